@@ -1,0 +1,57 @@
+Partial Class ZeitErfArbeitszeiten
+    Inherits Quatero.Basis.Forms.EvrovanForm
+
+    Friend WithEvents SubFormWochenModell As Quatero.Controls.SubFormHolder
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents EvrovanSplitContainer1 As Quatero.Controls.EvrovanSplitContainer
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents GridArbZeitModell As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents EvrovanBindingNavigator1 As Quatero.Controls.EvrovanBindingNavigator
+    Friend WithEvents BSArbZModell As System.Windows.Forms.BindingSource
+    Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents BSArbZKategorie As System.Windows.Forms.BindingSource
+    Friend WithEvents cmdAddModell As Quatero.Controls.EvrovanSmallToolStripButton
+    Friend WithEvents EvrovanSplitContainer3 As Quatero.Controls.EvrovanSplitContainer
+    Friend WithEvents EvrovanSplitContainer4 As Quatero.Controls.EvrovanSplitContainer
+    Friend WithEvents dgvMitarbeiter As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents dgvIntervall As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents BSMitarbeiter As System.Windows.Forms.BindingSource
+    Friend WithEvents BSIntervalle As System.Windows.Forms.BindingSource
+    Friend WithEvents EvrovanBindingNavigator3 As Quatero.Controls.EvrovanBindingNavigator
+    Friend WithEvents BindingNavigatorCountItem2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents BindingNavigatorSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents EvrovanBindingNavigator4 As Quatero.Controls.EvrovanBindingNavigator
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnAddIntervall As Quatero.Controls.EvrovanSmallToolStripButton
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents EvrovanSplitContainer5 As Quatero.Controls.EvrovanSplitContainer
+    Friend WithEvents EvrovanSplitContainer6 As Quatero.Controls.EvrovanSplitContainer
+    Friend WithEvents sdgvMAInter As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents EvrovanBindingNavigator5 As Quatero.Controls.EvrovanBindingNavigator
+    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents EvrovanBindingNavigator6 As Quatero.Controls.EvrovanBindingNavigator
+    Friend WithEvents grdvTISaetze As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AddNew As Quatero.Controls.EvrovanSmallToolStripButton
+    Friend WithEvents dgvTagesInterv As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents BSTagesInterv As System.Windows.Forms.BindingSource
+    Friend WithEvents cmdBearbeiten As Quatero.Controls.EvrovanButton
+    Friend WithEvents cmdabbrechen As Quatero.Controls.EvrovanButton
+    Friend WithEvents cmdAZLöschen As Quatero.Controls.EvrovanSmallToolStripButton
+    Friend WithEvents cmdWochenintLoeschen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmdTagesabwLoeschen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BtnWiAbbr As Quatero.Controls.EvrovanButton
+    Friend WithEvents BtnWIBearb As Quatero.Controls.EvrovanButton
+    Friend WithEvents SubFormWochenInt As Quatero.Controls.SubFormHolder
+    Friend WithEvents BtnTIAbbr As Quatero.Controls.EvrovanButton
+    Friend WithEvents BtnTIBearb As Quatero.Controls.EvrovanButton
+    Friend WithEvents SubFormTagesInt As Quatero.Controls.SubFormHolder
+    Friend WithEvents sgbAZModell As Quatero.Controls.EvrovanGroupBox
+    Friend WithEvents sgbMitarbeiter As Quatero.Controls.EvrovanGroupBox
+    Friend WithEvents sgbWochenintervalle As Quatero.Controls.EvrovanGroupBox
+    Friend WithEvents sgbMitarbeiterTA As Quatero.Controls.EvrovanGroupBox
+    Friend WithEvents sgbTagesabweichung As Quatero.Controls.EvrovanGroupBox
+End Class

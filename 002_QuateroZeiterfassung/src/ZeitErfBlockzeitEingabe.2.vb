@@ -1,0 +1,4 @@
+Partial Public Class ZeitErfBlockzeitEingabe
+    Inherits Basis.Forms.EvrovanForm
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class ZeitErfKonfiguration
+    Inherits Quatero.Basis.Vorgaben.VorgabeForm
+
+End Class

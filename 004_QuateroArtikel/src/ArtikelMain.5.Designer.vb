@@ -1,0 +1,67 @@
+Partial Class ArtikelMain
+    Inherits Quatero.Basis.Forms.EvrovanForm
+
+    Friend WithEvents Para35Anteil As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents LetzterEKMulti As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents LetzterWerks As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents LetzterNetto As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents LetzterBrutto As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Kennung As System.Windows.Forms.ComboBox
+    Friend WithEvents Mwst As Quatero.Controls.EvrovanMCComboBox
+    Friend WithEvents Bestellen_BeiHkz As Quatero.Controls.EvrovanMCComboBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents bezUnterWarenText As System.Windows.Forms.Label
+    Friend WithEvents bezHauptWarenText As System.Windows.Forms.Label
+    Friend WithEvents EigeneLohnminuten As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents LohnMinuten As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents tabLangtext As System.Windows.Forms.TabPage
+    Friend WithEvents Langtext As Quatero.Controls.Evrovan_RichTextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents tabArtikel As System.Windows.Forms.TabPage
+    Friend WithEvents grpBoxZuschlagPreise As System.Windows.Forms.GroupBox
+    Friend WithEvents lblRegieZuschlag As System.Windows.Forms.Label
+    Friend WithEvents lblAuftragZuschlag As System.Windows.Forms.Label
+    Friend WithEvents lblZuschlagmultifest As System.Windows.Forms.Label
+    Friend WithEvents ZuschlagVkKleinteile As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents ZuschlagVK As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents RegieZuschlagsMultiFest As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents AuftragZuschlagsMultiFest As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents bezZuschlagGruppenBezeichnung As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents ZuschlGr As Quatero.Controls.EvrovanMCComboBox
+    Friend WithEvents lblZuschlagMulti As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Brutto As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents lblWerks As System.Windows.Forms.Label
+    Friend WithEvents Netto As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents lblNetto As System.Windows.Forms.Label
+    Friend WithEvents lblBrutto As System.Windows.Forms.Label
+
+    Friend WithEvents Werks As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents VkListeFest As System.Windows.Forms.CheckBox
+    Friend WithEvents RabattGr As Quatero.Controls.EvrovanMCComboBox
+    Friend WithEvents lblEkfest As System.Windows.Forms.Label
+    Friend WithEvents ekfest As System.Windows.Forms.CheckBox
+    Friend WithEvents bezRabatt As System.Windows.Forms.Label
+    Friend WithEvents bezRabattGruppenBezeichnung As System.Windows.Forms.Label
+    Friend WithEvents EKMulti As Quatero.Controls.EvrovanTextBox
+End Class

@@ -1,0 +1,63 @@
+Imports Quatero.Controls
+Partial Public Class ArtikelMain
+    Inherits Quatero.Basis.Forms.EvrovanForm
+
+    Friend WithEvents EK As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents ListenVk As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents lblRabattGruppe As System.Windows.Forms.Label
+    Friend WithEvents lblEkMulti As System.Windows.Forms.Label
+    Friend WithEvents lblEK As System.Windows.Forms.Label
+    Friend WithEvents lblVkListe As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents VkMulti As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Nummer As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents PreisArt As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents VKMultiKleinteile As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Rab_ZuschlagGruppeKleinteile As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Rab_ZuschlagGruppeAuftrag As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents bezHKZName As System.Windows.Forms.Label
+    Friend WithEvents HKZ As Quatero.Controls.EvrovanMCComboBox
+    Friend WithEvents Text3 As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Text2 As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Text1 As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents MatchCode As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Artikelnummer As Controls.EvrovanTextBox
+    Friend WithEvents Label1 As Windows.Forms.Label
+    Friend WithEvents BestellNr As Controls.EvrovanTextBox
+    Friend WithEvents Label2 As Windows.Forms.Label
+    Friend WithEvents Label3 As Windows.Forms.Label
+    Friend WithEvents Label4 As Windows.Forms.Label
+    Friend WithEvents Label5 As Windows.Forms.Label
+    Friend WithEvents Tabs As Windows.Forms.TabControl
+    Friend WithEvents EvrovanRTFToolLeiste1 As Controls.EvrovanRTFToolLeiste
+    Friend WithEvents UnterMinus As Controls.EvrovanButton
+    Friend WithEvents UnterPlus As Controls.EvrovanButton
+    Friend WithEvents RefMinus As Controls.EvrovanButton
+    Friend WithEvents RefPlus As Controls.EvrovanButton
+    Friend WithEvents RevNummer As Controls.EvrovanTextBox
+    Friend WithEvents Lfdnr As Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents UnterHKZ As Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents UnterBestellnr As Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Kurztext As Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Menge As Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ID As Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents LangTextAuswahl As Windows.Forms.TabControl
+    Friend WithEvents TabDatanorm As Windows.Forms.TabPage
+    Friend WithEvents TabEigen As Windows.Forms.TabPage
+    Friend WithEvents Langtext_Eigen As Controls.Evrovan_RichTextBox
+    Friend WithEvents Label8 As Windows.Forms.Label
+    Friend WithEvents Label15 As Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents btnDatanormPreisEinblenden As Controls.EvrovanButton
+    Friend WithEvents HauptArtikelKalkulieren As Windows.Forms.Button
+    Friend WithEvents Para35Anteil_Euro As Controls.EvrovanTextBox
+    Friend WithEvents Label10 As Windows.Forms.Label
+    Friend WithEvents DataGridViewTextBoxColumn6 As Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents LetztePreispflege As Controls.ctlDatumEingabe
+    Friend WithEvents BewegungsDatum As Controls.ctlDatumEingabe
+    Friend WithEvents AenderungsDatum As Controls.ctlDatumEingabe
+    Friend WithEvents PreisAenderungsDatum As Controls.ctlDatumEingabe
+    Friend WithEvents AnlageDatum As Controls.ctlDatumEingabe
+    Friend WithEvents Kostenstelle As Controls.EvrovanComboBox
+    Friend WithEvents Mengeneinheit As Controls.EvrovanComboBox
+End Class

@@ -1,0 +1,52 @@
+Partial Class Artikel_Finder
+    Inherits Basis.Forms.EvrovanForm
+
+    Friend WithEvents SplitContainer1 As Controls.EvrovanSplitContainer
+    Friend WithEvents grdArtikel As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents HändlerDazu As Quatero.Controls.EvrovanButton
+    Friend WithEvents ArtikelDazu As Quatero.Controls.EvrovanButton
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Einklappen As System.Windows.Forms.Button
+    Friend WithEvents Ausrichtung As System.Windows.Forms.Button
+    Friend WithEvents HauptContainer As Controls.EvrovanSplitContainer
+    Friend WithEvents ArtikelBearbeitung As Quatero.Controls.SubFormHolder
+    Friend WithEvents OK As Quatero.Controls.EvrovanButton
+    Friend WithEvents Abbrechen As Quatero.Controls.EvrovanButton
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents AnzeigeArt As Controls.EvrovanGroupBox
+    Friend WithEvents HändlerAnz As Controls.EvrovanRadioButton
+    Friend WithEvents OhneAnz As Controls.EvrovanRadioButton
+    Friend WithEvents MakroAnz As Controls.EvrovanRadioButton
+    Friend WithEvents WiederHKZ As Controls.EvrovanRadioButton
+    Friend WithEvents lbl_WiederHKZ As System.Windows.Forms.Label
+    Friend WithEvents ArtikelDazu_a As Quatero.Controls.EvrovanButton
+    Friend WithEvents bNavArtikel As Quatero.Controls.EvrovanBindingNavigator
+    Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnSuchen As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnSuchenZurück As Quatero.Controls.EvrovanButton
+    Friend WithEvents SuchBegriff As Quatero.Controls.EvrovanTextBoxMitBeschreibung
+    Friend WithEvents ctlHändlerGrid As Quatero.Artikel.Suchen.EvrovanHändlerCtrl
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents Menue As Quatero.Controls.EvrovanToolStrip
+    Friend WithEvents btnDatanorm As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnDrucken As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnStapel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnEinstellungen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnWarengruppen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnExport As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnArtikel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SubFormArtikel As Quatero.Controls.SubFormHolder
+    Friend WithEvents StatusZeile As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents btnMakro As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnAuswertung As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnImport As System.Windows.Forms.ToolStripButton
+    Friend WithEvents spltSuchen As Controls.EvrovanSplitContainer
+    Friend WithEvents grpFilter As Controls.EvrovanGroupBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents EkBis_Filter As Controls.EvrovanTextBox
+End Class

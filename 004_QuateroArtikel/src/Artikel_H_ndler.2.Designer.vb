@@ -1,0 +1,70 @@
+Partial Class Artikel_Händler
+    Inherits Quatero.Basis.Vorgaben.VorgabeForm
+
+    Friend WithEvents Bearbeiten As System.Windows.Forms.Button
+    Friend WithEvents BS As System.Windows.Forms.BindingSource
+    Friend WithEvents HauptContainer As Quatero.Controls.EvrovanSplitContainer
+    Friend WithEvents HändlerDazu As Quatero.Controls.EvrovanButton
+    Friend WithEvents ctrlTab As System.Windows.Forms.TabControl
+
+    Friend WithEvents HändlerDaten As System.Windows.Forms.TabPage
+    Friend WithEvents KundenNummer As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Sortierung As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents NummerBeiUns As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents NummerBeiLieferant As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents AnzeigeName As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents HKZ_Name As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Nummer As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents tabOnline As System.Windows.Forms.TabPage
+    Friend WithEvents VorgabenLesen As System.Windows.Forms.TabPage
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents DatanormPfad As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents LetzteDatanormDatei As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents ProzAbweichung As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents NettoPreiseLöschen As System.Windows.Forms.CheckBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Data_MitHistorie As System.Windows.Forms.CheckBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Data_FaktorLohnÄndern As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Data_LohnMinutenErsetzen As System.Windows.Forms.CheckBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Data_GesperrtePreiseNichtÄndern As System.Windows.Forms.CheckBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Data_KurztextÄndern As System.Windows.Forms.CheckBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Data_MatchcodeÄndern As System.Windows.Forms.CheckBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Data_LagerLöschen As System.Windows.Forms.CheckBox
+    Friend WithEvents DataVorgabenlesen As Quatero.Controls.EvrovanButton
+    Friend WithEvents Pfad_Suchen As Quatero.Controls.EvrovanButton
+    Friend WithEvents OrdnerSuchen As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents AdresseAnzeigen As Quatero.Controls.EvrovanTextBox
+
+    Friend WithEvents btnAdresseSuchen As Quatero.Controls.EvrovanButton
+    Friend WithEvents lblOnlineHändler As System.Windows.Forms.Label
+    Friend WithEvents grdWebFirmen As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents WebFirmaWeg As Quatero.Controls.EvrovanButton
+    Friend WithEvents WebFirmaDazu As Quatero.Controls.EvrovanButton
+    Friend WithEvents BS_WEBFirmen As System.Windows.Forms.BindingSource
+    Friend WithEvents ctlHändlerGrid As Quatero.Artikel.Suchen.EvrovanHändlerCtrl
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents grpPasswort As Quatero.Controls.EvrovanGroupBox
+    Friend WithEvents lblPasswort As System.Windows.Forms.Label
+    Friend WithEvents tbxPasswort As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents tbxPasswortWieder As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents lblDatanorm As System.Windows.Forms.Label
+    Friend WithEvents tbxPasswort_IDSWieder As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents tbxPasswort_IDS As Quatero.Controls.EvrovanTextBox
+End Class

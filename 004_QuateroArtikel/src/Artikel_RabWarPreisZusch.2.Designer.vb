@@ -1,0 +1,49 @@
+Partial Class Artikel_RabWarPreisZusch
+    Inherits Basis.Vorgaben.VorgabeForm
+
+    Friend WithEvents DatenMinus As Controls.EvrovanButton
+    Friend WithEvents DatenPlus As Controls.EvrovanButton
+    Friend WithEvents tabDaten As System.Windows.Forms.TabControl
+    Friend WithEvents tabWarengruppen As System.Windows.Forms.TabPage
+    Friend WithEvents tabRabattgruppen As System.Windows.Forms.TabPage
+    Friend WithEvents tabZuschlagsgruppen As System.Windows.Forms.TabPage
+    Friend WithEvents grdPreisgruppen As Controls.EvrovanDataGridView
+    Friend WithEvents tabPreisgruppen As System.Windows.Forms.TabPage
+    Friend WithEvents tabMengeneinheiten As System.Windows.Forms.TabPage
+    Friend WithEvents tabSynonyme As System.Windows.Forms.TabPage
+    Friend WithEvents grdMengeneinheiten As Controls.EvrovanDataGridView
+    Friend WithEvents grdSynonyme As Controls.EvrovanDataGridView
+    Friend WithEvents grdWarengruppen As Controls.EvrovanDataGridView
+    Friend WithEvents grdZuschlagsgruppen As Controls.EvrovanDataGridView
+    Friend WithEvents grdRabattGruppen As Controls.EvrovanDataGridView
+    Friend WithEvents HKZ As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Rab_Nummer As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Rab_Bezeichnung As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Art As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents Rabatt As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Prozent As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ZuschlagGruppe As Controls.DataGridViewMultiColumnComboColumn
+    Friend WithEvents Zuschlag As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ZuschlagGruppeKleinteile As Controls.DataGridViewMultiColumnComboColumn
+    Friend WithEvents ZuschlagKleinteile As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents tabRundungstabelle As System.Windows.Forms.TabPage
+    Friend WithEvents PreisgruppeKalk As Controls.EvrovanButton
+    Friend WithEvents grdRundungstabelle As Controls.EvrovanDataGridView
+    Friend WithEvents BSource As System.Windows.Forms.BindingSource
+    Friend WithEvents bNavWarengruppen As Controls.EvrovanBindingNavigator
+    Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents bNavRabattGruppen As Controls.EvrovanBindingNavigator
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents bNavZuschlagsGruppen As Controls.EvrovanBindingNavigator
+    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents bNavPreisgruppen As Controls.EvrovanBindingNavigator
+    Friend WithEvents ToolStripLabel3 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents bNavMengeneinheiten As Controls.EvrovanBindingNavigator
+    Friend WithEvents ToolStripLabel4 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents bNavSynonyme As Controls.EvrovanBindingNavigator
+End Class

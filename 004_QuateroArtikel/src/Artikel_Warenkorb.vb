@@ -1,0 +1,7 @@
+Public Class Artikel_Warenkorb
+
+    Public Sub Senden()
+
+    End Sub
+
+End Class

@@ -1,0 +1,67 @@
+Imports Quatero.Controls
+Partial Class LagerMain
+    Inherits Quatero.Basis.Forms.EvrovanForm
+
+    Friend WithEvents btnAuswertung As Quatero.Controls.EvrovanButton
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents btn_UGS_VonBestellnr As Quatero.Controls.EvrovanButton
+    Friend WithEvents btn_UGS_BisBestellnr As Quatero.Controls.EvrovanButton
+    Friend WithEvents TabBestellungen As System.Windows.Forms.TabPage
+    Friend WithEvents BestellungSummen As Quatero.Controls.DataGridViewFooter
+    Friend WithEvents grdBestellungen As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents TabVerplant As System.Windows.Forms.TabPage
+    Friend WithEvents VerplantSummen As Quatero.Controls.DataGridViewFooter
+    Friend WithEvents grdVerplant As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents btnBewegungNachExcel As Quatero.Controls.EvrovanButton
+    Friend WithEvents cbxKommission_UGS As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents tabUnterArtikel As System.Windows.Forms.TabPage
+    Friend WithEvents grdUnterArtikel As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents Lfdnr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents UnterHKZ As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents UnterBestellnr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Kurztext As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Menge As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Disponibel As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents btnDispoHilfeEinblenden As Quatero.Controls.EvrovanButton
+    Friend WithEvents TabBestandInLager As System.Windows.Forms.TabPage
+    Friend WithEvents grdBestaendeInLager As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents BeständeSummen As Quatero.Controls.DataGridViewFooter
+    Friend WithEvents PreisPer As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TabZuAb As System.Windows.Forms.TabPage
+    Friend WithEvents cbxKommission As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents btnRegal As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnBuchen As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnKommission As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnLSSuchen As Quatero.Controls.EvrovanButton
+    Friend WithEvents tbxLieferscheinnummer As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents cbxLieferant As Quatero.Controls.EvrovanMCComboBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents tbxBuchMenge As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents tbxEinkaufGesamt As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents tbxEinkaufEinzel As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents tbxBuchungsDatum As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents grpBuchungsart As Quatero.Controls.EvrovanGroupBox
+    Friend WithEvents EvrovanRadioButton2 As Quatero.Controls.EvrovanRadioButton
+    Friend WithEvents EvrovanRadioButton1 As Quatero.Controls.EvrovanRadioButton
+    Friend WithEvents tbxLagerDispoInfo As EvrovanTextBox
+    Friend WithEvents grpKostenStelleZuAb As EvrovanGroupBox
+    Friend WithEvents KstAktiv_ZuAb As CheckBox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents lblProjektRegie_ZuAb As Label
+    Friend WithEvents rdBtnRegie_zuAb As EvrovanRadioButton
+    Friend WithEvents rdBtnProjekt_zuAb As EvrovanRadioButton
+    Friend WithEvents tbxMaterialSchein_ZuAb As EvrovanTextBox
+    Friend WithEvents Label13 As Label
+    Friend WithEvents grpKostenStelleUGS As EvrovanGroupBox
+    Friend WithEvents Label14 As Label
+    Friend WithEvents KstAktiv_UGS As CheckBox
+    Friend WithEvents Label15 As Label
+End Class

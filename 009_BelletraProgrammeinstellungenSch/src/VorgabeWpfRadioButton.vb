@@ -1,0 +1,9 @@
+Imports Belletra.Basis
+
+''' <summary>
+''' Option placed inside VorgabeWpfRadioButtonsGroup. It adds nothing to the base class.
+''' </summary>
+Public Class VorgabeWpfRadioButton
+    Inherits WPF.BelletraRadioButton
+
+End Class

@@ -1,0 +1,10 @@
+Imports System.Windows
+Imports System.Windows.Controls
+
+''' <summary>
+''' Interaktionslogik für AutoupdateView.xaml
+''' </summary>
+Public Class AutoupdateView
+    Inherits Belletra.Programmeinstellungen.Schnittstellen.VorgabeViewControl
+
+End Class

@@ -1,0 +1,14 @@
+Imports Belletra.Programmeinstellungen.Schnittstellen
+Imports Belletra.Basis
+Imports Belletra.Basis.Datenbank
+
+''' <summary>
+''' View for order print template settings, with no code-behind logic.
+''' </summary>
+Public Class BestellungenView
+    Inherits VorgabeViewControl
+
+    Dim objVorlage As SqlConnectResult
+
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class BrataVanRegalView
+
+    Friend WithEvents LokalerPfad As Global.Belletra.Programmeinstellungen.Schnittstellen.VorgabeWpfTextBox
+End Class

@@ -1,0 +1,3 @@
+Partial Public Class DesignView
+    Inherits Schnittstellen.VorgabeViewControl
+End Class

@@ -1,0 +1,5 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class ELSSchnittstelle
+    Inherits Belletra.Adressen.AdressenAllgemein.ADRSchnittstelle
+
+End Class

@@ -1,0 +1,5 @@
+''' <summary>
+''' All members are inherited from ADRSchnittstelle through the designer partial.
+''' </summary>
+Public Class ELSSchnittstelle
+End Class

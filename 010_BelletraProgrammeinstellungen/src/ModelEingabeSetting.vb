@@ -1,0 +1,10 @@
+Imports Belletra.Programmeinstellungen.Schnittstellen
+Imports Belletra.Basis.WPF
+
+''' <summary>
+''' Declares no members. All behaviour comes from ViewModelNotifyPropertyChanged.
+''' </summary>
+Public Class ModelEingabeSetting
+    Inherits ViewModelNotifyPropertyChanged
+
+End Class

@@ -1,0 +1,20 @@
+Imports Belletra.Basis.App
+Imports Belletra.Basis.Vorgaben
+Imports Belletra.Basis.Datentypen
+Imports Belletra.Basis.Datenbank
+Imports Belletra.Basis.tblAuftrag_Formular_Neu
+Imports Belletra.Basis.tblAuftrag_Formular_NeuTableAdapters
+Imports Belletra.Basis.tblPreise
+Imports Belletra.Basis.tblPreiseTableAdapters
+Imports Belletra.Basis.WPF
+Imports Belletra.Programmeinstellungen.Schnittstellen
+
+''' <summary>
+''' The base type comes from the XAML root element, VorgabeViewControl, so no Inherits line is
+''' needed here.
+''' </summary>
+Class PreisetikettView
+
+    Private objPreis As SqlConnectResult
+    Private objVorlage As SqlConnectResult
+End Class

@@ -1,0 +1,3 @@
+Partial Public Class ProgrammdesignView
+    Inherits Schnittstellen.VorgabeViewControl
+End Class

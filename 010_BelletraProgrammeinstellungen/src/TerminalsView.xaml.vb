@@ -1,0 +1,17 @@
+Imports Belletra.Programmeinstellungen.Schnittstellen
+
+''' <summary>
+''' Base constructor runs before InitializeComponent, which loads the XAML content.
+''' </summary>
+Public Class TerminalsView
+    Inherits VorgabeViewControl
+
+    Public Sub New()
+        MyBase.new()
+
+        ' Dieser Aufruf ist für den Designer erforderlich.
+        InitializeComponent()
+
+    End Sub
+
+End Class

@@ -1,0 +1,3 @@
+Public Class TickerView
+
+End Class

@@ -1,0 +1,333 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmKurzBriefSignatur
+    Inherits Basis.Forms.BelletraForm
+
+    'Form überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Wird vom Windows Form-Designer benötigt.
+    Private components As System.ComponentModel.IContainer
+
+    'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
+    'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
+    'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmKurzBriefSignatur))
+        Me.EvrovanSplitContainer1 = New Belletra.Controls.BelletraSplitContainer()
+        Me.EvrovanBindingNavigator1 = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.BS_Signatur = New System.Windows.Forms.BindingSource(Me.components)
+        Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
+        Me.BindingNavigatorSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.cmdAddSignatur = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
+        Me.BelletraDGVSignatur = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.UserIDName = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.cmdNeu = New Belletra.Basis.Controls.BelletraButton()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.txtUserID = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.SFH_Signatur = New Belletra.Basis.Controls.SubFormHolder()
+        Me.txtText = New System.Windows.Forms.Label()
+        Me.txtBezeichnung = New System.Windows.Forms.Label()
+        Me.cmdSpeichern = New Belletra.Basis.Controls.BelletraButton()
+        Me.SignaturBezeichnung = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.ColorDialog1 = New System.Windows.Forms.ColorDialog()
+        CType(Me.EvrovanSplitContainer1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.EvrovanSplitContainer1.Panel1.SuspendLayout()
+        Me.EvrovanSplitContainer1.Panel2.SuspendLayout()
+        Me.EvrovanSplitContainer1.SuspendLayout()
+        CType(Me.EvrovanBindingNavigator1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.EvrovanBindingNavigator1.SuspendLayout()
+        CType(Me.BS_Signatur, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BelletraDGVSignatur, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'EvrovanSplitContainer1
+        '
+        Me.EvrovanSplitContainer1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.EvrovanSplitContainer1.Location = New System.Drawing.Point(0, 0)
+        Me.EvrovanSplitContainer1.Name = "EvrovanSplitContainer1"
+        '
+        'EvrovanSplitContainer1.Panel1
+        '
+        Me.EvrovanSplitContainer1.Panel1.Controls.Add(Me.EvrovanBindingNavigator1)
+        Me.EvrovanSplitContainer1.Panel1.Controls.Add(Me.BelletraDGVSignatur)
+        '
+        'EvrovanSplitContainer1.Panel2
+        '
+        Me.EvrovanSplitContainer1.Panel2.Controls.Add(Me.UserIDName)
+        Me.EvrovanSplitContainer1.Panel2.Controls.Add(Me.cmdNeu)
+        Me.EvrovanSplitContainer1.Panel2.Controls.Add(Me.Label1)
+        Me.EvrovanSplitContainer1.Panel2.Controls.Add(Me.txtUserID)
+        Me.EvrovanSplitContainer1.Panel2.Controls.Add(Me.SFH_Signatur)
+        Me.EvrovanSplitContainer1.Panel2.Controls.Add(Me.txtText)
+        Me.EvrovanSplitContainer1.Panel2.Controls.Add(Me.txtBezeichnung)
+        Me.EvrovanSplitContainer1.Panel2.Controls.Add(Me.cmdSpeichern)
+        Me.EvrovanSplitContainer1.Panel2.Controls.Add(Me.SignaturBezeichnung)
+        Me.EvrovanSplitContainer1.Size = New System.Drawing.Size(655, 511)
+        Me.EvrovanSplitContainer1.SplitterDistance = 193
+        Me.EvrovanSplitContainer1.TabIndex = 0
+        Me.EvrovanSplitContainer1.BelletraSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
+        Me.EvrovanSplitContainer1.BelletraSCPanel2MinSize = 25
+        Me.EvrovanSplitContainer1.BelletraSCSplitterRegistryKey = Nothing
+        Me.EvrovanSplitContainer1.BelletraSCSplitterSaveOption = Belletra.Controls.BelletraSplitContainerSaveOption.SystemSettings_In_Registry
+        '
+        'EvrovanBindingNavigator1
+        '
+        Me.EvrovanBindingNavigator1.AddNewItem = Nothing
+        Me.EvrovanBindingNavigator1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.EvrovanBindingNavigator1.AutoSize = False
+        Me.EvrovanBindingNavigator1.BindingSource = Me.BS_Signatur
+        Me.EvrovanBindingNavigator1.CountItem = Me.BindingNavigatorCountItem
+        Me.EvrovanBindingNavigator1.CountItemFormat = "{0} Sätze"
+        Me.EvrovanBindingNavigator1.DeleteItem = Nothing
+        Me.EvrovanBindingNavigator1.Dock = System.Windows.Forms.DockStyle.None
+        Me.EvrovanBindingNavigator1.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
+        Me.EvrovanBindingNavigator1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BindingNavigatorCountItem, Me.BindingNavigatorSeparator1, Me.cmdAddSignatur})
+        Me.EvrovanBindingNavigator1.Location = New System.Drawing.Point(3, 482)
+        Me.EvrovanBindingNavigator1.MoveFirstItem = Nothing
+        Me.EvrovanBindingNavigator1.MoveLastItem = Nothing
+        Me.EvrovanBindingNavigator1.MoveNextItem = Nothing
+        Me.EvrovanBindingNavigator1.MovePreviousItem = Nothing
+        Me.EvrovanBindingNavigator1.Name = "EvrovanBindingNavigator1"
+        Me.EvrovanBindingNavigator1.PositionItem = Nothing
+        Me.EvrovanBindingNavigator1.Size = New System.Drawing.Size(187, 25)
+        Me.EvrovanBindingNavigator1.TabIndex = 2
+        Me.EvrovanBindingNavigator1.Text = "EvrovanBindingNavigator1"
+        '
+        'BS_Signatur
+        '
+        '
+        'BindingNavigatorCountItem
+        '
+        Me.BindingNavigatorCountItem.Name = "BindingNavigatorCountItem"
+        Me.BindingNavigatorCountItem.Size = New System.Drawing.Size(51, 22)
+        Me.BindingNavigatorCountItem.Text = "{0} Sätze"
+        Me.BindingNavigatorCountItem.ToolTipText = "Die Gesamtanzahl der Elemente."
+        '
+        'BindingNavigatorSeparator1
+        '
+        Me.BindingNavigatorSeparator1.Name = "BindingNavigatorSeparator1"
+        Me.BindingNavigatorSeparator1.Size = New System.Drawing.Size(6, 25)
+        '
+        'cmdAddSignatur
+        '
+        Me.cmdAddSignatur.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.cmdAddSignatur.Image = CType(resources.GetObject("cmdAddSignatur.Image"), System.Drawing.Image)
+        Me.cmdAddSignatur.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.cmdAddSignatur.Name = "cmdAddSignatur"
+        Me.cmdAddSignatur.Size = New System.Drawing.Size(23, 22)
+        Me.cmdAddSignatur.Text = "Neue Signatur anlegen"
+        Me.cmdAddSignatur.BelletraImageKey = "Plus"
+        '
+        'BelletraDGVSignatur
+        '
+        Me.BelletraDGVSignatur.AllowUserToAddRows = False
+        Me.BelletraDGVSignatur.AllowUserToDeleteRows = False
+        Me.BelletraDGVSignatur.AllowUserToResizeRows = False
+        Me.BelletraDGVSignatur.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.BelletraDGVSignatur.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.BelletraDGVSignatur.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.BelletraDGVSignatur.Location = New System.Drawing.Point(3, 11)
+        Me.BelletraDGVSignatur.MultiSelect = False
+        Me.BelletraDGVSignatur.Name = "BelletraDGVSignatur"
+        Me.BelletraDGVSignatur.RowHeadersVisible = False
+        Me.BelletraDGVSignatur.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.BelletraDGVSignatur.ShowCellToolTips = False
+        Me.BelletraDGVSignatur.Size = New System.Drawing.Size(187, 468)
+        Me.BelletraDGVSignatur.TabIndex = 0
+        Me.BelletraDGVSignatur.BelletraDGVColsNotInvisible = Nothing
+        Me.BelletraDGVSignatur.BelletraDGVEditColumns = Nothing
+        Me.BelletraDGVSignatur.BelletraDGVRegistryKey = "EvrovanForm_BelletraDGVSignatur"
+        Me.BelletraDGVSignatur.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.SystemSettings_In_Registry
+        Me.BelletraDGVSignatur.BelletraDGVStyle = True
+        '
+        'UserIDName
+        '
+        Me.UserIDName.Location = New System.Drawing.Point(274, 29)
+        Me.UserIDName.Name = "UserIDName"
+        Me.UserIDName.Size = New System.Drawing.Size(155, 20)
+        Me.UserIDName.TabIndex = 13
+        Me.UserIDName.BelletraDataBoundProzentBox = False
+        Me.UserIDName.BelletraFormatEnabled = False
+        Me.UserIDName.BelletraFormatString = "#,##0.00"
+        Me.UserIDName.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BeachteEigenschaft
+        Me.UserIDName.BelletraOnFocusCursorOnTextEnd = False
+        Me.UserIDName.BelletraOnFocusTextSelected = False
+        Me.UserIDName.BelletraProzentAusgabeAktivieren = False
+        Me.UserIDName.BelletraProzentText = "0,00000"
+        Me.UserIDName.BelletraSetDefaultValue = True
+        Me.UserIDName.BelletraWinContextMenuEnabled = True
+        '
+        'cmdNeu
+        '
+        Me.cmdNeu.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.cmdNeu.BackColor = System.Drawing.Color.White
+        Me.cmdNeu.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.cmdNeu.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(190, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.cmdNeu.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.cmdNeu.ForeColor = System.Drawing.Color.Black
+        Me.cmdNeu.Location = New System.Drawing.Point(12, 482)
+        Me.cmdNeu.Name = "cmdNeu"
+        Me.cmdNeu.Size = New System.Drawing.Size(26, 24)
+        Me.cmdNeu.TabIndex = 1
+        Me.cmdNeu.Text = "+"
+        Me.cmdNeu.TextColor = System.Drawing.Color.Black
+        Me.cmdNeu.UseVisualStyleBackColor = True
+        Me.cmdNeu.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.cmdNeu.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.cmdNeu.Belletra_BorderRadius = 0
+        Me.cmdNeu.Belletra_BorderSize = 1
+        Me.cmdNeu.Belletra_UseCustomFlatDesign = False
+        Me.cmdNeu.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Belletra_Normal
+        Me.cmdNeu.BelletraClickOnEnter = False
+        Me.cmdNeu.BelletraImageKey = Nothing
+        Me.cmdNeu.Visible = False
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(242, 11)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(66, 13)
+        Me.Label1.TabIndex = 12
+        Me.Label1.Text = "Benutzer ID:"
+        '
+        'txtUserID
+        '
+        Me.txtUserID.Location = New System.Drawing.Point(245, 29)
+        Me.txtUserID.Name = "txtUserID"
+        Me.txtUserID.Size = New System.Drawing.Size(23, 20)
+        Me.txtUserID.TabIndex = 11
+        Me.txtUserID.BelletraDataBoundProzentBox = False
+        Me.txtUserID.BelletraFormatEnabled = False
+        Me.txtUserID.BelletraFormatString = "#,##0.00"
+        Me.txtUserID.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BeachteEigenschaft
+        Me.txtUserID.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtUserID.BelletraOnFocusTextSelected = False
+        Me.txtUserID.BelletraProzentAusgabeAktivieren = False
+        Me.txtUserID.BelletraProzentText = "0,00000"
+        Me.txtUserID.BelletraSetDefaultValue = True
+        Me.txtUserID.BelletraWinContextMenuEnabled = True
+        '
+        'SFH_Signatur
+        '
+        Me.SFH_Signatur.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.SFH_Signatur.Location = New System.Drawing.Point(12, 75)
+        Me.SFH_Signatur.Name = "SFH_Signatur"
+        Me.SFH_Signatur.Size = New System.Drawing.Size(435, 403)
+        Me.SFH_Signatur.SubForm = Nothing
+        Me.SFH_Signatur.SubFormDockStyle = System.Windows.Forms.DockStyle.Fill
+        Me.SFH_Signatur.SubFormOhneClose = Nothing
+        Me.SFH_Signatur.TabIndex = 10
+        '
+        'txtText
+        '
+        Me.txtText.AutoSize = True
+        Me.txtText.Location = New System.Drawing.Point(9, 57)
+        Me.txtText.Name = "txtText"
+        Me.txtText.Size = New System.Drawing.Size(76, 13)
+        Me.txtText.TabIndex = 9
+        Me.txtText.Text = "Vorlagen Text:"
+        '
+        'txtBezeichnung
+        '
+        Me.txtBezeichnung.AutoSize = True
+        Me.txtBezeichnung.Location = New System.Drawing.Point(9, 11)
+        Me.txtBezeichnung.Name = "txtBezeichnung"
+        Me.txtBezeichnung.Size = New System.Drawing.Size(72, 13)
+        Me.txtBezeichnung.TabIndex = 8
+        Me.txtBezeichnung.Text = "Bezeichnung:"
+        '
+        'cmdSpeichern
+        '
+        Me.cmdSpeichern.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cmdSpeichern.BackColor = System.Drawing.Color.White
+        Me.cmdSpeichern.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.cmdSpeichern.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(190, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.cmdSpeichern.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.cmdSpeichern.ForeColor = System.Drawing.Color.Black
+        Me.cmdSpeichern.Location = New System.Drawing.Point(372, 483)
+        Me.cmdSpeichern.Name = "cmdSpeichern"
+        Me.cmdSpeichern.Size = New System.Drawing.Size(75, 23)
+        Me.cmdSpeichern.TabIndex = 7
+        Me.cmdSpeichern.Text = "Speichern"
+        Me.cmdSpeichern.TextColor = System.Drawing.Color.Black
+        Me.cmdSpeichern.UseVisualStyleBackColor = True
+        Me.cmdSpeichern.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.cmdSpeichern.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.cmdSpeichern.Belletra_BorderRadius = 0
+        Me.cmdSpeichern.Belletra_BorderSize = 1
+        Me.cmdSpeichern.Belletra_UseCustomFlatDesign = False
+        Me.cmdSpeichern.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Belletra_Normal
+        Me.cmdSpeichern.BelletraClickOnEnter = False
+        Me.cmdSpeichern.BelletraImageKey = Nothing
+        '
+        'SignaturBezeichnung
+        '
+        Me.SignaturBezeichnung.Location = New System.Drawing.Point(12, 29)
+        Me.SignaturBezeichnung.MaxLength = 30
+        Me.SignaturBezeichnung.Name = "SignaturBezeichnung"
+        Me.SignaturBezeichnung.Size = New System.Drawing.Size(214, 20)
+        Me.SignaturBezeichnung.TabIndex = 6
+        Me.SignaturBezeichnung.BelletraDataBoundProzentBox = False
+        Me.SignaturBezeichnung.BelletraFormatEnabled = False
+        Me.SignaturBezeichnung.BelletraFormatString = "#,##0.00"
+        Me.SignaturBezeichnung.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BeachteEigenschaft
+        Me.SignaturBezeichnung.BelletraOnFocusCursorOnTextEnd = False
+        Me.SignaturBezeichnung.BelletraOnFocusTextSelected = False
+        Me.SignaturBezeichnung.BelletraProzentAusgabeAktivieren = False
+        Me.SignaturBezeichnung.BelletraProzentText = "0,00000"
+        Me.SignaturBezeichnung.BelletraSetDefaultValue = True
+        Me.SignaturBezeichnung.BelletraWinContextMenuEnabled = True
+        '
+        'frmKurzBriefSignatur
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.ClientSize = New System.Drawing.Size(655, 511)
+        Me.Controls.Add(Me.EvrovanSplitContainer1)
+        Me.Name = "frmKurzBriefSignatur"
+        Me.BelletraFormBackupLeft = 15
+        Me.BelletraFormBackupTop = -209
+        Me.EvrovanSplitContainer1.Panel1.ResumeLayout(False)
+        Me.EvrovanSplitContainer1.Panel2.ResumeLayout(False)
+        Me.EvrovanSplitContainer1.Panel2.PerformLayout()
+        CType(Me.EvrovanSplitContainer1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.EvrovanSplitContainer1.ResumeLayout(False)
+        CType(Me.EvrovanBindingNavigator1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.EvrovanBindingNavigator1.ResumeLayout(False)
+        Me.EvrovanBindingNavigator1.PerformLayout()
+        CType(Me.BS_Signatur, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BelletraDGVSignatur, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents EvrovanSplitContainer1 As Controls.BelletraSplitContainer
+    Friend WithEvents BelletraDGVSignatur As Basis.Controls.BelletraDataGridView
+    Friend WithEvents cmdNeu As Basis.Controls.BelletraButton
+    Friend WithEvents SFH_Signatur As Basis.Controls.SubFormHolder
+    Friend WithEvents txtText As System.Windows.Forms.Label
+    Friend WithEvents txtBezeichnung As System.Windows.Forms.Label
+    Friend WithEvents cmdSpeichern As Basis.Controls.BelletraButton
+    Friend WithEvents SignaturBezeichnung As Basis.Controls.BelletraTextBox
+    Friend WithEvents BS_Signatur As System.Windows.Forms.BindingSource
+    Friend WithEvents txtUserID As Basis.Controls.BelletraTextBox
+    Friend WithEvents ColorDialog1 As System.Windows.Forms.ColorDialog
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents UserIDName As Basis.Controls.BelletraTextBox
+    Friend WithEvents EvrovanBindingNavigator1 As Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents BindingNavigatorSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdAddSignatur As Basis.Controls.BelletraSmallToolStripButton
+End Class

@@ -1,0 +1,4 @@
+''' <summary>
+''' Handlers receive only the clicked day's date, with no sender or event arguments.
+''' </summary>
+Public Delegate Sub tpKalenderWocheDayOnClick(ByVal datum As Date)

@@ -1,0 +1,724 @@
+Imports Belletra.Basis
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class AdrDSGVO
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim BelletraDataGridViewDefaultColumn1 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn2 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn3 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn4 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn5 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn6 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn7 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn8 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrDSGVO))
+        Me.TabControl1 = New System.Windows.Forms.TabControl()
+        Me.tabLoeschen = New System.Windows.Forms.TabPage()
+        Me.grpStapelGefunden = New System.Windows.Forms.GroupBox()
+        Me.grdKunden = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.clmNummer = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.clmName = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.clmName2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.clmStrasse = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.clmOrt = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.clmAnzRechnungen = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.clmAnzSchulbuch = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cmlAnzBestellungen = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.clmAnzKasse = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.AnzAbo = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.btnNurPruefung = New Belletra.Basis.Controls.BelletraButton()
+        Me.lblAktDatum = New System.Windows.Forms.Label()
+        Me.tbxDatumSystem = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.btnLoeschen = New Belletra.Basis.Controls.BelletraButton()
+        Me.grpAnzeigeLöschInfo = New System.Windows.Forms.GroupBox()
+        Me.tbxDatenInfo_Loeschen = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.grpStapelLöschen = New System.Windows.Forms.GroupBox()
+        Me.chkStapelAktiv = New System.Windows.Forms.CheckBox()
+        Me.grpStapelLoeschen = New Belletra.Basis.Controls.BelletraGroupBox()
+        Me.rdbOhneUmsatz_10 = New Belletra.Basis.Controls.BelletraRadioButton()
+        Me.rdbOhneUmsatz_3 = New Belletra.Basis.Controls.BelletraRadioButton()
+        Me.rdbOhneUmsatz_2 = New Belletra.Basis.Controls.BelletraRadioButton()
+        Me.rdbOhneUmsatz_1 = New Belletra.Basis.Controls.BelletraRadioButton()
+        Me.grpEinzel = New System.Windows.Forms.GroupBox()
+        Me.btnKundeSuchen = New Belletra.Basis.Controls.BelletraButton()
+        Me.tbxKundeDaten = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.tabKundenInfo = New System.Windows.Forms.TabPage()
+        Me.GroupBox3 = New System.Windows.Forms.GroupBox()
+        Me.tbxDatenInfo_Datei = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.btnDateiErzeugen = New Belletra.Basis.Controls.BelletraButton()
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
+        Me.btnKundeSuchen_Infos = New Belletra.Basis.Controls.BelletraButton()
+        Me.tbxKundeDaten_Infos = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.TabControl1.SuspendLayout()
+        Me.tabLoeschen.SuspendLayout()
+        Me.grpStapelGefunden.SuspendLayout()
+        CType(Me.grdKunden, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpAnzeigeLöschInfo.SuspendLayout()
+        Me.grpStapelLöschen.SuspendLayout()
+        Me.grpStapelLoeschen.SuspendLayout()
+        Me.grpEinzel.SuspendLayout()
+        Me.tabKundenInfo.SuspendLayout()
+        Me.GroupBox3.SuspendLayout()
+        Me.GroupBox2.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'TabControl1
+        '
+        Me.TabControl1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom)  _
+            Or System.Windows.Forms.AnchorStyles.Left)  _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.TabControl1.Controls.Add(Me.tabLoeschen)
+        Me.TabControl1.Controls.Add(Me.tabKundenInfo)
+        Me.TabControl1.Location = New System.Drawing.Point(12, 12)
+        Me.TabControl1.Name = "TabControl1"
+        Me.TabControl1.SelectedIndex = 0
+        Me.TabControl1.Size = New System.Drawing.Size(1025, 721)
+        Me.TabControl1.TabIndex = 0
+        '
+        'tabLoeschen
+        '
+        Me.tabLoeschen.Controls.Add(Me.grpStapelGefunden)
+        Me.tabLoeschen.Controls.Add(Me.btnNurPruefung)
+        Me.tabLoeschen.Controls.Add(Me.lblAktDatum)
+        Me.tabLoeschen.Controls.Add(Me.tbxDatumSystem)
+        Me.tabLoeschen.Controls.Add(Me.btnLoeschen)
+        Me.tabLoeschen.Controls.Add(Me.grpAnzeigeLöschInfo)
+        Me.tabLoeschen.Controls.Add(Me.grpStapelLöschen)
+        Me.tabLoeschen.Controls.Add(Me.grpEinzel)
+        Me.tabLoeschen.Location = New System.Drawing.Point(4, 22)
+        Me.tabLoeschen.Name = "tabLoeschen"
+        Me.tabLoeschen.Padding = New System.Windows.Forms.Padding(3)
+        Me.tabLoeschen.Size = New System.Drawing.Size(1017, 695)
+        Me.tabLoeschen.TabIndex = 0
+        Me.tabLoeschen.Text = "Daten löschen"
+        Me.tabLoeschen.UseVisualStyleBackColor = True
+        '
+        'grpStapelGefunden
+        '
+        Me.grpStapelGefunden.Controls.Add(Me.grdKunden)
+        Me.grpStapelGefunden.Location = New System.Drawing.Point(50, 482)
+        Me.grpStapelGefunden.Name = "grpStapelGefunden"
+        Me.grpStapelGefunden.Size = New System.Drawing.Size(948, 195)
+        Me.grpStapelGefunden.TabIndex = 60
+        Me.grpStapelGefunden.TabStop = False
+        Me.grpStapelGefunden.Text = "Info - Adressen, die im Stapel gelöscht werden"
+        '
+        'grdKunden
+        '
+        Me.grdKunden.AllowUserToAddRows = False
+        Me.grdKunden.AllowUserToDeleteRows = False
+        Me.grdKunden.AllowUserToOrderColumns = True
+        Me.grdKunden.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom)  _
+            Or System.Windows.Forms.AnchorStyles.Left)  _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.grdKunden.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.grdKunden.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.clmNummer, Me.clmName, Me.clmName2, Me.clmStrasse, Me.clmOrt, Me.clmAnzRechnungen, Me.clmAnzSchulbuch, Me.cmlAnzBestellungen, Me.clmAnzKasse, Me.AnzAbo})
+        Me.grdKunden.Location = New System.Drawing.Point(18, 19)
+        Me.grdKunden.Name = "grdKunden"
+        Me.grdKunden.RowHeadersVisible = False
+        Me.grdKunden.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.grdKunden.Size = New System.Drawing.Size(924, 170)
+        Me.grdKunden.TabIndex = 59
+        Me.grdKunden.BelletraDGVColsNotInvisible = Nothing
+        BelletraDataGridViewDefaultColumn1.DisplayIndex = 0
+        BelletraDataGridViewDefaultColumn1.Name = "Position"
+        BelletraDataGridViewDefaultColumn1.Width = 35
+        Me.grdKunden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
+        BelletraDataGridViewDefaultColumn2.DisplayIndex = 0
+        BelletraDataGridViewDefaultColumn2.Name = "ISBN"
+        Me.grdKunden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
+        BelletraDataGridViewDefaultColumn3.DisplayIndex = 0
+        BelletraDataGridViewDefaultColumn3.Name = "Matchcode"
+        Me.grdKunden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
+        BelletraDataGridViewDefaultColumn4.DisplayIndex = 0
+        BelletraDataGridViewDefaultColumn4.Name = "Stück"
+        BelletraDataGridViewDefaultColumn4.Width = 40
+        Me.grdKunden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
+        BelletraDataGridViewDefaultColumn5.DisplayIndex = 0
+        BelletraDataGridViewDefaultColumn5.Name = "Preis"
+        BelletraDataGridViewDefaultColumn5.Width = 40
+        Me.grdKunden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
+        BelletraDataGridViewDefaultColumn6.DisplayIndex = 0
+        BelletraDataGridViewDefaultColumn6.Name = "Gesamt"
+        BelletraDataGridViewDefaultColumn6.Width = 50
+        Me.grdKunden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
+        BelletraDataGridViewDefaultColumn7.DisplayIndex = 0
+        BelletraDataGridViewDefaultColumn7.Name = "LaufendeNummer"
+        BelletraDataGridViewDefaultColumn7.Visible = False
+        BelletraDataGridViewDefaultColumn7.Width = 40
+        Me.grdKunden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn7)
+        BelletraDataGridViewDefaultColumn8.DisplayIndex = 0
+        BelletraDataGridViewDefaultColumn8.Name = "Kopfnummer"
+        BelletraDataGridViewDefaultColumn8.Visible = False
+        BelletraDataGridViewDefaultColumn8.Width = 40
+        Me.grdKunden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn8)
+        Me.grdKunden.BelletraDGVEditColumns = Nothing
+        Me.grdKunden.BelletraDGVRegistryKey = "ADR_Details_Kasse_PosDaten1"
+        Me.grdKunden.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.LastCellAnyMerkeAlleStandard
+        '
+        'clmNummer
+        '
+        Me.clmNummer.DataPropertyName = "AuswertungNr"
+        Me.clmNummer.HeaderText = "Nummer"
+        Me.clmNummer.Name = "clmNummer"
+        '
+        'clmName
+        '
+        Me.clmName.DataPropertyName = "Bezeichnung01"
+        Me.clmName.HeaderText = "Name"
+        Me.clmName.Name = "clmName"
+        '
+        'clmName2
+        '
+        Me.clmName2.DataPropertyName = "Bezeichnung02"
+        Me.clmName2.HeaderText = "Name2"
+        Me.clmName2.Name = "clmName2"
+        '
+        'clmStrasse
+        '
+        Me.clmStrasse.DataPropertyName = "Bezeichnung03"
+        Me.clmStrasse.HeaderText = "Straße"
+        Me.clmStrasse.Name = "clmStrasse"
+        '
+        'clmOrt
+        '
+        Me.clmOrt.DataPropertyName = "Bezeichnung04"
+        Me.clmOrt.HeaderText = "Ort"
+        Me.clmOrt.Name = "clmOrt"
+        '
+        'clmAnzRechnungen
+        '
+        Me.clmAnzRechnungen.DataPropertyName = "Feld01"
+        Me.clmAnzRechnungen.HeaderText = "AnzRechnungen"
+        Me.clmAnzRechnungen.Name = "clmAnzRechnungen"
+        '
+        'clmAnzSchulbuch
+        '
+        Me.clmAnzSchulbuch.DataPropertyName = "Feld02"
+        Me.clmAnzSchulbuch.HeaderText = "AnzSchulbuch"
+        Me.clmAnzSchulbuch.Name = "clmAnzSchulbuch"
+        '
+        'cmlAnzBestellungen
+        '
+        Me.cmlAnzBestellungen.DataPropertyName = "Feld03"
+        Me.cmlAnzBestellungen.HeaderText = "Bestellungen"
+        Me.cmlAnzBestellungen.Name = "cmlAnzBestellungen"
+        '
+        'clmAnzKasse
+        '
+        Me.clmAnzKasse.DataPropertyName = "Feld04"
+        Me.clmAnzKasse.HeaderText = "AnzKassenbelege"
+        Me.clmAnzKasse.Name = "clmAnzKasse"
+        '
+        'AnzAbo
+        '
+        Me.AnzAbo.DataPropertyName = "Feld05"
+        Me.AnzAbo.HeaderText = "Abos"
+        Me.AnzAbo.Name = "AnzAbo"
+        '
+        'btnNurPruefung
+        '
+        Me.btnNurPruefung.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnNurPruefung.BackColor = System.Drawing.Color.Transparent
+        Me.btnNurPruefung.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.btnNurPruefung.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(190, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.btnNurPruefung.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnNurPruefung.ForeColor = System.Drawing.Color.Black
+        Me.btnNurPruefung.Image = CType(resources.GetObject("btnNurPruefung.Image"), System.Drawing.Image)
+        Me.btnNurPruefung.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnNurPruefung.Location = New System.Drawing.Point(592, 434)
+        Me.btnNurPruefung.Name = "btnNurPruefung"
+        Me.btnNurPruefung.Size = New System.Drawing.Size(219, 32)
+        Me.btnNurPruefung.TabIndex = 58
+        Me.btnNurPruefung.Text = "Nur Prüfung - passiert noch nichts"
+        Me.btnNurPruefung.TextColor = System.Drawing.Color.Black
+        Me.btnNurPruefung.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.btnNurPruefung.UseVisualStyleBackColor = False
+        Me.btnNurPruefung.Belletra_BackgroundColor = System.Drawing.Color.Transparent
+        Me.btnNurPruefung.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnNurPruefung.Belletra_BorderRadius = 0
+        Me.btnNurPruefung.Belletra_BorderSize = 1
+        Me.btnNurPruefung.Belletra_UseCustomFlatDesign = False
+        Me.btnNurPruefung.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnNurPruefung.BelletraClickOnEnter = False
+        Me.btnNurPruefung.BelletraImageKey = "Hilfe"
+        '
+        'lblAktDatum
+        '
+        Me.lblAktDatum.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lblAktDatum.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblAktDatum.Location = New System.Drawing.Point(24, 437)
+        Me.lblAktDatum.Name = "lblAktDatum"
+        Me.lblAktDatum.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.lblAktDatum.Size = New System.Drawing.Size(319, 32)
+        Me.lblAktDatum.TabIndex = 57
+        Me.lblAktDatum.Text = "Datum / Zeit SQL Server"
+        '
+        'tbxDatumSystem
+        '
+        Me.tbxDatumSystem.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.tbxDatumSystem.Enabled = False
+        Me.tbxDatumSystem.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.tbxDatumSystem.Location = New System.Drawing.Point(349, 434)
+        Me.tbxDatumSystem.Multiline = True
+        Me.tbxDatumSystem.Name = "tbxDatumSystem"
+        Me.tbxDatumSystem.ReadOnly = True
+        Me.tbxDatumSystem.Size = New System.Drawing.Size(237, 32)
+        Me.tbxDatumSystem.TabIndex = 54
+        Me.tbxDatumSystem.BelletraDataBoundProzentBox = False
+        Me.tbxDatumSystem.BelletraFormatEnabled = False
+        Me.tbxDatumSystem.BelletraFormatString = "#,##0.00"
+        Me.tbxDatumSystem.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraFormatDecimal
+        Me.tbxDatumSystem.BelletraOnFocusCursorOnTextEnd = False
+        Me.tbxDatumSystem.BelletraOnFocusTextSelected = False
+        Me.tbxDatumSystem.BelletraProzentAusgabeAktivieren = False
+        Me.tbxDatumSystem.BelletraProzentText = "0,00000"
+        Me.tbxDatumSystem.BelletraSetDefaultValue = True
+        Me.tbxDatumSystem.BelletraWinContextMenuEnabled = True
+        '
+        'btnLoeschen
+        '
+        Me.btnLoeschen.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnLoeschen.BackColor = System.Drawing.Color.Transparent
+        Me.btnLoeschen.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.btnLoeschen.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(190, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.btnLoeschen.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnLoeschen.ForeColor = System.Drawing.Color.Black
+        Me.btnLoeschen.Image = CType(resources.GetObject("btnLoeschen.Image"), System.Drawing.Image)
+        Me.btnLoeschen.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnLoeschen.Location = New System.Drawing.Point(875, 434)
+        Me.btnLoeschen.Name = "btnLoeschen"
+        Me.btnLoeschen.Size = New System.Drawing.Size(123, 32)
+        Me.btnLoeschen.TabIndex = 56
+        Me.btnLoeschen.Text = "Löschen starten"
+        Me.btnLoeschen.TextColor = System.Drawing.Color.Black
+        Me.btnLoeschen.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.btnLoeschen.UseVisualStyleBackColor = False
+        Me.btnLoeschen.Belletra_BackgroundColor = System.Drawing.Color.Transparent
+        Me.btnLoeschen.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnLoeschen.Belletra_BorderRadius = 0
+        Me.btnLoeschen.Belletra_BorderSize = 1
+        Me.btnLoeschen.Belletra_UseCustomFlatDesign = False
+        Me.btnLoeschen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnLoeschen.BelletraClickOnEnter = False
+        Me.btnLoeschen.BelletraImageKey = "Minus"
+        '
+        'grpAnzeigeLöschInfo
+        '
+        Me.grpAnzeigeLöschInfo.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left)  _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.grpAnzeigeLöschInfo.Controls.Add(Me.tbxDatenInfo_Loeschen)
+        Me.grpAnzeigeLöschInfo.Location = New System.Drawing.Point(592, 42)
+        Me.grpAnzeigeLöschInfo.Name = "grpAnzeigeLöschInfo"
+        Me.grpAnzeigeLöschInfo.Size = New System.Drawing.Size(406, 386)
+        Me.grpAnzeigeLöschInfo.TabIndex = 55
+        Me.grpAnzeigeLöschInfo.TabStop = False
+        Me.grpAnzeigeLöschInfo.Text = "Folgende Daten werden glöscht"
+        '
+        'tbxDatenInfo_Loeschen
+        '
+        Me.tbxDatenInfo_Loeschen.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left)  _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.tbxDatenInfo_Loeschen.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.tbxDatenInfo_Loeschen.Location = New System.Drawing.Point(6, 33)
+        Me.tbxDatenInfo_Loeschen.Multiline = True
+        Me.tbxDatenInfo_Loeschen.Name = "tbxDatenInfo_Loeschen"
+        Me.tbxDatenInfo_Loeschen.ReadOnly = True
+        Me.tbxDatenInfo_Loeschen.ScrollBars = System.Windows.Forms.ScrollBars.Both
+        Me.tbxDatenInfo_Loeschen.Size = New System.Drawing.Size(394, 347)
+        Me.tbxDatenInfo_Loeschen.TabIndex = 54
+        Me.tbxDatenInfo_Loeschen.BelletraDataBoundProzentBox = False
+        Me.tbxDatenInfo_Loeschen.BelletraFormatEnabled = False
+        Me.tbxDatenInfo_Loeschen.BelletraFormatString = "#,##0.00"
+        Me.tbxDatenInfo_Loeschen.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraFormatDecimal
+        Me.tbxDatenInfo_Loeschen.BelletraOnFocusCursorOnTextEnd = False
+        Me.tbxDatenInfo_Loeschen.BelletraOnFocusTextSelected = False
+        Me.tbxDatenInfo_Loeschen.BelletraProzentAusgabeAktivieren = False
+        Me.tbxDatenInfo_Loeschen.BelletraProzentText = "0,00000"
+        Me.tbxDatenInfo_Loeschen.BelletraSetDefaultValue = True
+        Me.tbxDatenInfo_Loeschen.BelletraWinContextMenuEnabled = True
+        '
+        'grpStapelLöschen
+        '
+        Me.grpStapelLöschen.Controls.Add(Me.chkStapelAktiv)
+        Me.grpStapelLöschen.Controls.Add(Me.grpStapelLoeschen)
+        Me.grpStapelLöschen.Location = New System.Drawing.Point(50, 238)
+        Me.grpStapelLöschen.Name = "grpStapelLöschen"
+        Me.grpStapelLöschen.Size = New System.Drawing.Size(536, 190)
+        Me.grpStapelLöschen.TabIndex = 54
+        Me.grpStapelLöschen.TabStop = False
+        Me.grpStapelLöschen.Text = "Kunden im Stapel mit allen Daten löschen"
+        '
+        'chkStapelAktiv
+        '
+        Me.chkStapelAktiv.AutoSize = True
+        Me.chkStapelAktiv.Location = New System.Drawing.Point(16, 35)
+        Me.chkStapelAktiv.Name = "chkStapelAktiv"
+        Me.chkStapelAktiv.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.chkStapelAktiv.Size = New System.Drawing.Size(142, 17)
+        Me.chkStapelAktiv.TabIndex = 16
+        Me.chkStapelAktiv.TabStop = False
+        Me.chkStapelAktiv.Text = "Stapellöschen aktivieren"
+        Me.chkStapelAktiv.UseVisualStyleBackColor = True
+        '
+        'grpStapelLoeschen
+        '
+        Me.grpStapelLoeschen.Controls.Add(Me.rdbOhneUmsatz_10)
+        Me.grpStapelLoeschen.Controls.Add(Me.rdbOhneUmsatz_3)
+        Me.grpStapelLoeschen.Controls.Add(Me.rdbOhneUmsatz_2)
+        Me.grpStapelLoeschen.Controls.Add(Me.rdbOhneUmsatz_1)
+        Me.grpStapelLoeschen.Location = New System.Drawing.Point(6, 71)
+        Me.grpStapelLoeschen.Name = "grpStapelLoeschen"
+        Me.grpStapelLoeschen.Size = New System.Drawing.Size(524, 100)
+        Me.grpStapelLoeschen.TabIndex = 0
+        Me.grpStapelLoeschen.TabStop = False
+        Me.grpStapelLoeschen.Text = "Lösche alle Kunden  ohne Umsatz ..."
+        Me.grpStapelLoeschen.BelletraScalingEnabled = True
+        '
+        'rdbOhneUmsatz_10
+        '
+        Me.rdbOhneUmsatz_10.Location = New System.Drawing.Point(58, 64)
+        Me.rdbOhneUmsatz_10.Name = "rdbOhneUmsatz_10"
+        Me.rdbOhneUmsatz_10.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.rdbOhneUmsatz_10.Size = New System.Drawing.Size(405, 17)
+        Me.rdbOhneUmsatz_10.TabIndex = 4
+        Me.rdbOhneUmsatz_10.TabStop = True
+        Me.rdbOhneUmsatz_10.Text = "länger als 10 (steuerliche Aufbewahrungszeit) Jahre"
+        Me.rdbOhneUmsatz_10.UseVisualStyleBackColor = True
+        Me.rdbOhneUmsatz_10.BelletraRadionButtonValue = CType(4, Long)
+        '
+        'rdbOhneUmsatz_3
+        '
+        Me.rdbOhneUmsatz_3.Location = New System.Drawing.Point(343, 29)
+        Me.rdbOhneUmsatz_3.Name = "rdbOhneUmsatz_3"
+        Me.rdbOhneUmsatz_3.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.rdbOhneUmsatz_3.Size = New System.Drawing.Size(120, 17)
+        Me.rdbOhneUmsatz_3.TabIndex = 3
+        Me.rdbOhneUmsatz_3.TabStop = True
+        Me.rdbOhneUmsatz_3.Text = "länger als 3 Jahre"
+        Me.rdbOhneUmsatz_3.UseVisualStyleBackColor = True
+        Me.rdbOhneUmsatz_3.BelletraRadionButtonValue = CType(3, Long)
+        '
+        'rdbOhneUmsatz_2
+        '
+        Me.rdbOhneUmsatz_2.Location = New System.Drawing.Point(186, 29)
+        Me.rdbOhneUmsatz_2.Name = "rdbOhneUmsatz_2"
+        Me.rdbOhneUmsatz_2.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.rdbOhneUmsatz_2.Size = New System.Drawing.Size(117, 17)
+        Me.rdbOhneUmsatz_2.TabIndex = 2
+        Me.rdbOhneUmsatz_2.TabStop = True
+        Me.rdbOhneUmsatz_2.Text = "länger als 2 Jahre"
+        Me.rdbOhneUmsatz_2.UseVisualStyleBackColor = True
+        Me.rdbOhneUmsatz_2.BelletraRadionButtonValue = CType(2, Long)
+        '
+        'rdbOhneUmsatz_1
+        '
+        Me.rdbOhneUmsatz_1.Location = New System.Drawing.Point(45, 29)
+        Me.rdbOhneUmsatz_1.Name = "rdbOhneUmsatz_1"
+        Me.rdbOhneUmsatz_1.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.rdbOhneUmsatz_1.Size = New System.Drawing.Size(107, 17)
+        Me.rdbOhneUmsatz_1.TabIndex = 1
+        Me.rdbOhneUmsatz_1.TabStop = True
+        Me.rdbOhneUmsatz_1.Text = "länger als 1 Jahr"
+        Me.rdbOhneUmsatz_1.UseVisualStyleBackColor = True
+        Me.rdbOhneUmsatz_1.BelletraRadionButtonValue = CType(1, Long)
+        '
+        'grpEinzel
+        '
+        Me.grpEinzel.Controls.Add(Me.btnKundeSuchen)
+        Me.grpEinzel.Controls.Add(Me.tbxKundeDaten)
+        Me.grpEinzel.Controls.Add(Me.Label14)
+        Me.grpEinzel.Location = New System.Drawing.Point(50, 42)
+        Me.grpEinzel.Name = "grpEinzel"
+        Me.grpEinzel.Size = New System.Drawing.Size(536, 190)
+        Me.grpEinzel.TabIndex = 53
+        Me.grpEinzel.TabStop = False
+        Me.grpEinzel.Text = "Einen Kunden mit allen Daten löschen"
+        '
+        'btnKundeSuchen
+        '
+        Me.btnKundeSuchen.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnKundeSuchen.BackColor = System.Drawing.Color.White
+        Me.btnKundeSuchen.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.btnKundeSuchen.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(190, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.btnKundeSuchen.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnKundeSuchen.ForeColor = System.Drawing.Color.Black
+        Me.btnKundeSuchen.Image = CType(resources.GetObject("btnKundeSuchen.Image"), System.Drawing.Image)
+        Me.btnKundeSuchen.Location = New System.Drawing.Point(114, 33)
+        Me.btnKundeSuchen.Name = "btnKundeSuchen"
+        Me.btnKundeSuchen.Padding = New System.Windows.Forms.Padding(0, 0, 2, 2)
+        Me.btnKundeSuchen.Size = New System.Drawing.Size(24, 22)
+        Me.btnKundeSuchen.TabIndex = 53
+        Me.btnKundeSuchen.TextColor = System.Drawing.Color.Black
+        Me.btnKundeSuchen.UseVisualStyleBackColor = False
+        Me.btnKundeSuchen.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnKundeSuchen.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnKundeSuchen.Belletra_BorderRadius = 0
+        Me.btnKundeSuchen.Belletra_BorderSize = 1
+        Me.btnKundeSuchen.Belletra_UseCustomFlatDesign = False
+        Me.btnKundeSuchen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnKundeSuchen.BelletraClickOnEnter = False
+        Me.btnKundeSuchen.BelletraImageKey = "Suchen"
+        '
+        'tbxKundeDaten
+        '
+        Me.tbxKundeDaten.Location = New System.Drawing.Point(174, 33)
+        Me.tbxKundeDaten.Multiline = True
+        Me.tbxKundeDaten.Name = "tbxKundeDaten"
+        Me.tbxKundeDaten.ReadOnly = True
+        Me.tbxKundeDaten.ScrollBars = System.Windows.Forms.ScrollBars.Both
+        Me.tbxKundeDaten.Size = New System.Drawing.Size(334, 121)
+        Me.tbxKundeDaten.TabIndex = 51
+        Me.tbxKundeDaten.BelletraDataBoundProzentBox = False
+        Me.tbxKundeDaten.BelletraFormatEnabled = False
+        Me.tbxKundeDaten.BelletraFormatString = "#,##0.00"
+        Me.tbxKundeDaten.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraFormatDecimal
+        Me.tbxKundeDaten.BelletraOnFocusCursorOnTextEnd = False
+        Me.tbxKundeDaten.BelletraOnFocusTextSelected = False
+        Me.tbxKundeDaten.BelletraProzentAusgabeAktivieren = False
+        Me.tbxKundeDaten.BelletraProzentText = "0,00000"
+        Me.tbxKundeDaten.BelletraSetDefaultValue = True
+        Me.tbxKundeDaten.BelletraWinContextMenuEnabled = True
+        '
+        'Label14
+        '
+        Me.Label14.Location = New System.Drawing.Point(16, 36)
+        Me.Label14.Name = "Label14"
+        Me.Label14.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.Label14.Size = New System.Drawing.Size(92, 13)
+        Me.Label14.TabIndex = 52
+        Me.Label14.Text = "Kunde suchen"
+        '
+        'tabKundenInfo
+        '
+        Me.tabKundenInfo.Controls.Add(Me.GroupBox3)
+        Me.tabKundenInfo.Controls.Add(Me.btnDateiErzeugen)
+        Me.tabKundenInfo.Controls.Add(Me.GroupBox2)
+        Me.tabKundenInfo.Location = New System.Drawing.Point(4, 22)
+        Me.tabKundenInfo.Name = "tabKundenInfo"
+        Me.tabKundenInfo.Padding = New System.Windows.Forms.Padding(3)
+        Me.tabKundenInfo.Size = New System.Drawing.Size(1017, 695)
+        Me.tabKundenInfo.TabIndex = 1
+        Me.tabKundenInfo.Text = "Informationsdatei erstellen"
+        Me.tabKundenInfo.UseVisualStyleBackColor = True
+        '
+        'GroupBox3
+        '
+        Me.GroupBox3.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom)  _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox3.Controls.Add(Me.tbxDatenInfo_Datei)
+        Me.GroupBox3.Location = New System.Drawing.Point(21, 214)
+        Me.GroupBox3.Name = "GroupBox3"
+        Me.GroupBox3.Size = New System.Drawing.Size(826, 475)
+        Me.GroupBox3.TabIndex = 58
+        Me.GroupBox3.TabStop = False
+        Me.GroupBox3.Text = "Folgende Daten wurden gefunden und werden in die Datei geschrieben"
+        '
+        'tbxDatenInfo_Datei
+        '
+        Me.tbxDatenInfo_Datei.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom)  _
+            Or System.Windows.Forms.AnchorStyles.Left)  _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.tbxDatenInfo_Datei.Location = New System.Drawing.Point(6, 33)
+        Me.tbxDatenInfo_Datei.Multiline = True
+        Me.tbxDatenInfo_Datei.Name = "tbxDatenInfo_Datei"
+        Me.tbxDatenInfo_Datei.ReadOnly = True
+        Me.tbxDatenInfo_Datei.ScrollBars = System.Windows.Forms.ScrollBars.Both
+        Me.tbxDatenInfo_Datei.Size = New System.Drawing.Size(814, 436)
+        Me.tbxDatenInfo_Datei.TabIndex = 54
+        Me.tbxDatenInfo_Datei.BelletraDataBoundProzentBox = False
+        Me.tbxDatenInfo_Datei.BelletraFormatEnabled = False
+        Me.tbxDatenInfo_Datei.BelletraFormatString = "#,##0.00"
+        Me.tbxDatenInfo_Datei.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraFormatDecimal
+        Me.tbxDatenInfo_Datei.BelletraOnFocusCursorOnTextEnd = False
+        Me.tbxDatenInfo_Datei.BelletraOnFocusTextSelected = False
+        Me.tbxDatenInfo_Datei.BelletraProzentAusgabeAktivieren = False
+        Me.tbxDatenInfo_Datei.BelletraProzentText = "0,00000"
+        Me.tbxDatenInfo_Datei.BelletraSetDefaultValue = True
+        Me.tbxDatenInfo_Datei.BelletraWinContextMenuEnabled = True
+        '
+        'btnDateiErzeugen
+        '
+        Me.btnDateiErzeugen.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnDateiErzeugen.BackColor = System.Drawing.Color.White
+        Me.btnDateiErzeugen.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.btnDateiErzeugen.FlatAppearance.BorderSize = 0
+        Me.btnDateiErzeugen.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(190, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.btnDateiErzeugen.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnDateiErzeugen.ForeColor = System.Drawing.Color.Black
+        Me.btnDateiErzeugen.Image = CType(resources.GetObject("btnDateiErzeugen.Image"), System.Drawing.Image)
+        Me.btnDateiErzeugen.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnDateiErzeugen.Location = New System.Drawing.Point(888, 657)
+        Me.btnDateiErzeugen.Name = "btnDateiErzeugen"
+        Me.btnDateiErzeugen.Size = New System.Drawing.Size(123, 32)
+        Me.btnDateiErzeugen.TabIndex = 57
+        Me.btnDateiErzeugen.Text = "Datei erstellen"
+        Me.btnDateiErzeugen.TextColor = System.Drawing.Color.Black
+        Me.btnDateiErzeugen.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.btnDateiErzeugen.UseVisualStyleBackColor = False
+        Me.btnDateiErzeugen.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnDateiErzeugen.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnDateiErzeugen.Belletra_BorderRadius = 0
+        Me.btnDateiErzeugen.Belletra_BorderSize = 1
+        Me.btnDateiErzeugen.Belletra_UseCustomFlatDesign = False
+        Me.btnDateiErzeugen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnDateiErzeugen.BelletraClickOnEnter = False
+        Me.btnDateiErzeugen.BelletraImageKey = "Speichern"
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.Controls.Add(Me.btnKundeSuchen_Infos)
+        Me.GroupBox2.Controls.Add(Me.tbxKundeDaten_Infos)
+        Me.GroupBox2.Controls.Add(Me.Label1)
+        Me.GroupBox2.Location = New System.Drawing.Point(21, 18)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(826, 190)
+        Me.GroupBox2.TabIndex = 54
+        Me.GroupBox2.TabStop = False
+        Me.GroupBox2.Text = "Alle gespeicherten Daten des Kunden un eine Datei"
+        '
+        'btnKundeSuchen_Infos
+        '
+        Me.btnKundeSuchen_Infos.BackColor = System.Drawing.Color.White
+        Me.btnKundeSuchen_Infos.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.btnKundeSuchen_Infos.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(190, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.btnKundeSuchen_Infos.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnKundeSuchen_Infos.ForeColor = System.Drawing.Color.Black
+        Me.btnKundeSuchen_Infos.Image = CType(resources.GetObject("btnKundeSuchen_Infos.Image"), System.Drawing.Image)
+        Me.btnKundeSuchen_Infos.Location = New System.Drawing.Point(114, 33)
+        Me.btnKundeSuchen_Infos.Name = "btnKundeSuchen_Infos"
+        Me.btnKundeSuchen_Infos.Padding = New System.Windows.Forms.Padding(0, 0, 2, 2)
+        Me.btnKundeSuchen_Infos.Size = New System.Drawing.Size(24, 22)
+        Me.btnKundeSuchen_Infos.TabIndex = 53
+        Me.btnKundeSuchen_Infos.TextColor = System.Drawing.Color.Black
+        Me.btnKundeSuchen_Infos.UseVisualStyleBackColor = False
+        Me.btnKundeSuchen_Infos.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnKundeSuchen_Infos.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnKundeSuchen_Infos.Belletra_BorderRadius = 0
+        Me.btnKundeSuchen_Infos.Belletra_BorderSize = 1
+        Me.btnKundeSuchen_Infos.Belletra_UseCustomFlatDesign = False
+        Me.btnKundeSuchen_Infos.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnKundeSuchen_Infos.BelletraClickOnEnter = False
+        Me.btnKundeSuchen_Infos.BelletraImageKey = "Suchen"
+        '
+        'tbxKundeDaten_Infos
+        '
+        Me.tbxKundeDaten_Infos.Location = New System.Drawing.Point(174, 33)
+        Me.tbxKundeDaten_Infos.Multiline = True
+        Me.tbxKundeDaten_Infos.Name = "tbxKundeDaten_Infos"
+        Me.tbxKundeDaten_Infos.ReadOnly = True
+        Me.tbxKundeDaten_Infos.ScrollBars = System.Windows.Forms.ScrollBars.Both
+        Me.tbxKundeDaten_Infos.Size = New System.Drawing.Size(646, 151)
+        Me.tbxKundeDaten_Infos.TabIndex = 51
+        Me.tbxKundeDaten_Infos.BelletraDataBoundProzentBox = False
+        Me.tbxKundeDaten_Infos.BelletraFormatEnabled = False
+        Me.tbxKundeDaten_Infos.BelletraFormatString = "#,##0.00"
+        Me.tbxKundeDaten_Infos.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraFormatDecimal
+        Me.tbxKundeDaten_Infos.BelletraOnFocusCursorOnTextEnd = False
+        Me.tbxKundeDaten_Infos.BelletraOnFocusTextSelected = False
+        Me.tbxKundeDaten_Infos.BelletraProzentAusgabeAktivieren = False
+        Me.tbxKundeDaten_Infos.BelletraProzentText = "0,00000"
+        Me.tbxKundeDaten_Infos.BelletraSetDefaultValue = True
+        Me.tbxKundeDaten_Infos.BelletraWinContextMenuEnabled = True
+        '
+        'Label1
+        '
+        Me.Label1.Location = New System.Drawing.Point(16, 36)
+        Me.Label1.Name = "Label1"
+        Me.Label1.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.Label1.Size = New System.Drawing.Size(92, 13)
+        Me.Label1.TabIndex = 52
+        Me.Label1.Text = "Kunde suchen"
+        '
+        'AdrDSGVO
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1049, 745)
+        Me.Controls.Add(Me.TabControl1)
+        Me.Name = "AdrDSGVO"
+        Me.Text = "AdrDSGVO"
+        Me.TabControl1.ResumeLayout(False)
+        Me.tabLoeschen.ResumeLayout(False)
+        Me.tabLoeschen.PerformLayout()
+        Me.grpStapelGefunden.ResumeLayout(False)
+        CType(Me.grdKunden, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.grpAnzeigeLöschInfo.ResumeLayout(False)
+        Me.grpAnzeigeLöschInfo.PerformLayout()
+        Me.grpStapelLöschen.ResumeLayout(False)
+        Me.grpStapelLöschen.PerformLayout()
+        Me.grpStapelLoeschen.ResumeLayout(False)
+        Me.grpEinzel.ResumeLayout(False)
+        Me.grpEinzel.PerformLayout()
+        Me.tabKundenInfo.ResumeLayout(False)
+        Me.GroupBox3.ResumeLayout(False)
+        Me.GroupBox3.PerformLayout()
+        Me.GroupBox2.ResumeLayout(False)
+        Me.GroupBox2.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents TabControl1 As TabControl
+    Friend WithEvents tabLoeschen As TabPage
+    Friend WithEvents tabKundenInfo As TabPage
+    Friend WithEvents tbxKundeDaten As Controls.BelletraTextBox
+    Friend WithEvents grpEinzel As GroupBox
+    Friend WithEvents grpStapelLöschen As GroupBox
+    Friend WithEvents grpStapelLoeschen As Controls.BelletraGroupBox
+    Friend WithEvents rdbOhneUmsatz_10 As Controls.BelletraRadioButton
+    Friend WithEvents rdbOhneUmsatz_3 As Controls.BelletraRadioButton
+    Friend WithEvents rdbOhneUmsatz_2 As Controls.BelletraRadioButton
+    Friend WithEvents rdbOhneUmsatz_1 As Controls.BelletraRadioButton
+    Friend WithEvents btnKundeSuchen As Controls.BelletraButton
+    Friend WithEvents grpAnzeigeLöschInfo As GroupBox
+    Friend WithEvents tbxDatenInfo_Loeschen As Controls.BelletraTextBox
+    Friend WithEvents btnLoeschen As Controls.BelletraButton
+    Friend WithEvents GroupBox2 As GroupBox
+    Friend WithEvents btnKundeSuchen_Infos As Controls.BelletraButton
+    Friend WithEvents tbxKundeDaten_Infos As Controls.BelletraTextBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents chkStapelAktiv As CheckBox
+    Friend WithEvents btnDateiErzeugen As Controls.BelletraButton
+    Friend WithEvents GroupBox3 As GroupBox
+    Friend WithEvents tbxDatenInfo_Datei As Controls.BelletraTextBox
+    Friend WithEvents lblAktDatum As Label
+    Friend WithEvents tbxDatumSystem As Controls.BelletraTextBox
+    Friend WithEvents Label14 As Label
+    Friend WithEvents btnNurPruefung As Controls.BelletraButton
+    Friend WithEvents grdKunden As Controls.BelletraDataGridView
+    Friend WithEvents clmNummer As DataGridViewTextBoxColumn
+    Friend WithEvents clmName As DataGridViewTextBoxColumn
+    Friend WithEvents clmName2 As DataGridViewTextBoxColumn
+    Friend WithEvents clmStrasse As DataGridViewTextBoxColumn
+    Friend WithEvents clmOrt As DataGridViewTextBoxColumn
+    Friend WithEvents clmAnzRechnungen As DataGridViewTextBoxColumn
+    Friend WithEvents clmAnzSchulbuch As DataGridViewTextBoxColumn
+    Friend WithEvents cmlAnzBestellungen As DataGridViewTextBoxColumn
+    Friend WithEvents clmAnzKasse As DataGridViewTextBoxColumn
+    Friend WithEvents AnzAbo As DataGridViewTextBoxColumn
+    Friend WithEvents grpStapelGefunden As GroupBox
+End Class

@@ -1,0 +1,54 @@
+Partial Class AdrImport
+    Inherits Basis.Vorgaben.VorgabeForm
+
+    Friend WithEvents TabControl As System.Windows.Forms.TabControl
+    Friend WithEvents TabImport As System.Windows.Forms.TabPage
+    Friend WithEvents TabEinstellungen As System.Windows.Forms.TabPage
+    Friend WithEvents grdImport As Basis.Controls.BelletraDataGridView
+    Friend WithEvents btnNeueDatei As Basis.Controls.BelletraButton
+    Friend WithEvents btnAdressenImportieren As Basis.Controls.BelletraButton
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents grpProfildetails As System.Windows.Forms.GroupBox
+    Friend WithEvents btnSpeichern As Basis.Controls.BelletraButton
+    Friend WithEvents btnLöschen As Basis.Controls.BelletraButton
+    Friend WithEvents btnNeu As Basis.Controls.BelletraButton
+    Friend WithEvents cmbProfile As Basis.Controls.BelletraComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents cmbTrennzeichen As Basis.Controls.BelletraComboBox
+    Friend WithEvents txtProfilname As Basis.Controls.BelletraTextBox
+    Friend WithEvents chkErsteZeileAnders As System.Windows.Forms.CheckBox
+    Friend WithEvents cmbUmschlusszeichen As Basis.Controls.BelletraComboBox
+    Friend WithEvents grdVorschau As Basis.Controls.BelletraDataGridView
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents bs As System.Windows.Forms.BindingSource
+    Friend WithEvents lblDatei As System.Windows.Forms.Label
+    Friend WithEvents lblGrdVorschauLeer As System.Windows.Forms.Label
+    Friend WithEvents lblDateiPfadVorschau As System.Windows.Forms.Label
+    Friend WithEvents btnDateiVorschau As Basis.Controls.BelletraButton
+    Friend WithEvents chkSpaltenstellenFest As System.Windows.Forms.CheckBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents bsProfilStellen As System.Windows.Forms.BindingSource
+    Friend WithEvents bNavProfilStellen As Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents BindingNavigatorAddItem As Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents BindingNavigatorDeleteItem As Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents txtFeldLand As Basis.Controls.BelletraTextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents txtFeldStraße As Basis.Controls.BelletraTextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents txtFeldName3 As Basis.Controls.BelletraTextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents txtFeldName2 As Basis.Controls.BelletraTextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents txtFeldName1 As Basis.Controls.BelletraTextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents txtFeldAnrede As Basis.Controls.BelletraTextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+End Class

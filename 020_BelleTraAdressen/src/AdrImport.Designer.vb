@@ -1,0 +1,1722 @@
+Partial Class AdrImport
+    Inherits Basis.Vorgaben.VorgabeForm
+
+    'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
+    'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
+    'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrImport))
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.TabControl = New System.Windows.Forms.TabControl()
+        Me.TabImport = New System.Windows.Forms.TabPage()
+        Me.bNavImport = New BelleTra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.btnAktualisieren = New System.Windows.Forms.ToolStripButton()
+        Me.lblDatei = New System.Windows.Forms.Label()
+        Me.grdImport = New BelleTra.Basis.Controls.BelletraDataGridView()
+        Me.TabEinstellungen = New System.Windows.Forms.TabPage()
+        Me.btnSpeichern = New BelleTra.Basis.Controls.BelletraButton()
+        Me.btnLöschen = New BelleTra.Basis.Controls.BelletraButton()
+        Me.btnNeu = New BelleTra.Basis.Controls.BelletraButton()
+        Me.cmbProfile = New BelleTra.Basis.Controls.BelletraComboBox()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.grpProfildetails = New System.Windows.Forms.GroupBox()
+        Me.cmbUntergruppe = New BelleTra.Basis.Controls.BelletraComboBox()
+        Me.Label29 = New System.Windows.Forms.Label()
+        Me.grdProfilStellen = New BelleTra.Basis.Controls.BelletraDataGridView()
+        Me.btnSpalteneinstellAnzeigen = New BelleTra.Basis.Controls.BelletraButton()
+        Me.bNavProfilStellen = New BelleTra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.BindingNavigatorAddItem = New BelleTra.Basis.Controls.BelletraSmallToolStripButton()
+        Me.BindingNavigatorDeleteItem = New BelleTra.Basis.Controls.BelletraSmallToolStripButton()
+        Me.btnPlatzhalterExterneBemerkung = New BelleTra.Basis.Controls.BelletraButton()
+        Me.btnPlatzhalterInterneBemerkung = New BelleTra.Basis.Controls.BelletraButton()
+        Me.btnPlatzhalterWebsite = New BelleTra.Basis.Controls.BelletraButton()
+        Me.btnPlatzhalterEMail = New BelleTra.Basis.Controls.BelletraButton()
+        Me.btnPlatzhalterMobil = New BelleTra.Basis.Controls.BelletraButton()
+        Me.btnPlatzhalterFax = New BelleTra.Basis.Controls.BelletraButton()
+        Me.btnPlatzhalterTelefon = New BelleTra.Basis.Controls.BelletraButton()
+        Me.btnPlatzhalterOrt = New BelleTra.Basis.Controls.BelletraButton()
+        Me.btnPlatzhalterPLZ = New BelleTra.Basis.Controls.BelletraButton()
+        Me.btnPlatzhalterLand = New BelleTra.Basis.Controls.BelletraButton()
+        Me.btnPlatzhalterStraße = New BelleTra.Basis.Controls.BelletraButton()
+        Me.btnPlatzhalterName3 = New BelleTra.Basis.Controls.BelletraButton()
+        Me.btnPlatzhalterName2 = New BelleTra.Basis.Controls.BelletraButton()
+        Me.btnPlatzhalterName1 = New BelleTra.Basis.Controls.BelletraButton()
+        Me.btnPlatzhalterAnrede = New BelleTra.Basis.Controls.BelletraButton()
+        Me.btnPlatzhalterSuchname = New BelleTra.Basis.Controls.BelletraButton()
+        Me.btnPlatzhalterNummer = New BelleTra.Basis.Controls.BelletraButton()
+        Me.txtFeldExterneBemerkung = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.Label28 = New System.Windows.Forms.Label()
+        Me.txtFeldInterneBemerkung = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.Label18 = New System.Windows.Forms.Label()
+        Me.txtFeldWebsite = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.Label19 = New System.Windows.Forms.Label()
+        Me.txtFeldEMail = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.Label21 = New System.Windows.Forms.Label()
+        Me.txtFeldMobil = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.Label22 = New System.Windows.Forms.Label()
+        Me.txtFeldFax = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.Label23 = New System.Windows.Forms.Label()
+        Me.txtFeldTelefon = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.Label25 = New System.Windows.Forms.Label()
+        Me.txtFeldOrt = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.Label26 = New System.Windows.Forms.Label()
+        Me.txtFeldPLZ = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.Label27 = New System.Windows.Forms.Label()
+        Me.txtFeldLand = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.Label17 = New System.Windows.Forms.Label()
+        Me.txtFeldStraße = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.Label16 = New System.Windows.Forms.Label()
+        Me.txtFeldName3 = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.Label15 = New System.Windows.Forms.Label()
+        Me.txtFeldName2 = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.txtFeldName1 = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.txtFeldAnrede = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.Label12 = New System.Windows.Forms.Label()
+        Me.txtFeldSuchname = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.txtFeldNummer = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.chkSpaltenstellenFest = New System.Windows.Forms.CheckBox()
+        Me.Label24 = New System.Windows.Forms.Label()
+        Me.lblDateiPfadVorschau = New System.Windows.Forms.Label()
+        Me.btnDateiVorschau = New BelleTra.Basis.Controls.BelletraButton()
+        Me.lblGrdVorschauLeer = New System.Windows.Forms.Label()
+        Me.grdVorschau = New BelleTra.Basis.Controls.BelletraDataGridView()
+        Me.Label20 = New System.Windows.Forms.Label()
+        Me.chkErsteZeileAnders = New System.Windows.Forms.CheckBox()
+        Me.cmbUmschlusszeichen = New BelleTra.Basis.Controls.BelletraComboBox()
+        Me.cmbTrennzeichen = New BelleTra.Basis.Controls.BelletraComboBox()
+        Me.txtProfilname = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.btnNeueDatei = New BelleTra.Basis.Controls.BelletraButton()
+        Me.btnAdressenImportieren = New BelleTra.Basis.Controls.BelletraButton()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.bs = New System.Windows.Forms.BindingSource(Me.components)
+        Me.bsProfilStellen = New System.Windows.Forms.BindingSource(Me.components)
+        Me.bsImport = New System.Windows.Forms.BindingSource(Me.components)
+        Me.Label30 = New System.Windows.Forms.Label()
+        Me.Label31 = New System.Windows.Forms.Label()
+        Me.btnNummernChecken = New BelleTra.Basis.Controls.BelletraButton()
+        Me.TabControl.SuspendLayout()
+        Me.TabImport.SuspendLayout()
+        CType(Me.bNavImport, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.bNavImport.SuspendLayout()
+        CType(Me.grdImport, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TabEinstellungen.SuspendLayout()
+        Me.grpProfildetails.SuspendLayout()
+        CType(Me.grdProfilStellen, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.bNavProfilStellen, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.bNavProfilStellen.SuspendLayout()
+        CType(Me.grdVorschau, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.bs, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.bsProfilStellen, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.bsImport, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'TabControl
+        '
+        Me.TabControl.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.TabControl.Controls.Add(Me.TabImport)
+        Me.TabControl.Controls.Add(Me.TabEinstellungen)
+        Me.TabControl.Location = New System.Drawing.Point(12, 3)
+        Me.TabControl.Name = "TabControl"
+        Me.TabControl.SelectedIndex = 0
+        Me.TabControl.Size = New System.Drawing.Size(784, 534)
+        Me.TabControl.SizeMode = System.Windows.Forms.TabSizeMode.Fixed
+        Me.TabControl.TabIndex = 0
+        '
+        'TabImport
+        '
+        Me.TabImport.Controls.Add(Me.bNavImport)
+        Me.TabImport.Controls.Add(Me.lblDatei)
+        Me.TabImport.Controls.Add(Me.grdImport)
+        Me.TabImport.Location = New System.Drawing.Point(4, 22)
+        Me.TabImport.Name = "TabImport"
+        Me.TabImport.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabImport.Size = New System.Drawing.Size(776, 508)
+        Me.TabImport.TabIndex = 0
+        Me.TabImport.Text = "Import"
+        Me.TabImport.UseVisualStyleBackColor = True
+        '
+        'bNavImport
+        '
+        Me.bNavImport.AddNewItem = Nothing
+        Me.bNavImport.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.bNavImport.AutoSize = False
+        Me.bNavImport.CountItem = Me.BindingNavigatorCountItem
+        Me.bNavImport.CountItemFormat = "{0} Sätze"
+        Me.bNavImport.DeleteItem = Nothing
+        Me.bNavImport.Dock = System.Windows.Forms.DockStyle.None
+        Me.bNavImport.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
+        Me.bNavImport.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BindingNavigatorCountItem, Me.ToolStripSeparator1, Me.btnAktualisieren})
+        Me.bNavImport.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.HorizontalStackWithOverflow
+        Me.bNavImport.Location = New System.Drawing.Point(6, 451)
+        Me.bNavImport.MoveFirstItem = Nothing
+        Me.bNavImport.MoveLastItem = Nothing
+        Me.bNavImport.MoveNextItem = Nothing
+        Me.bNavImport.MovePreviousItem = Nothing
+        Me.bNavImport.Name = "bNavImport"
+        Me.bNavImport.PositionItem = Nothing
+        Me.bNavImport.RenderMode = System.Windows.Forms.ToolStripRenderMode.Professional
+        Me.bNavImport.Size = New System.Drawing.Size(764, 25)
+        Me.bNavImport.TabIndex = 12
+        Me.bNavImport.Text = "Terminarten"
+        '
+        'BindingNavigatorCountItem
+        '
+        Me.BindingNavigatorCountItem.Name = "BindingNavigatorCountItem"
+        Me.BindingNavigatorCountItem.Size = New System.Drawing.Size(51, 22)
+        Me.BindingNavigatorCountItem.Text = "{0} Sätze"
+        Me.BindingNavigatorCountItem.ToolTipText = "Die Gesamtanzahl der Elemente."
+        '
+        'ToolStripSeparator1
+        '
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 25)
+        '
+        'btnAktualisieren
+        '
+        Me.btnAktualisieren.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnAktualisieren.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnAktualisieren.Name = "btnAktualisieren"
+        Me.btnAktualisieren.Size = New System.Drawing.Size(23, 22)
+        Me.btnAktualisieren.Text = "Ansicht aktualisieren"
+        '
+        'lblDatei
+        '
+        Me.lblDatei.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.lblDatei.AutoSize = True
+        Me.lblDatei.Location = New System.Drawing.Point(10, 488)
+        Me.lblDatei.Name = "lblDatei"
+        Me.lblDatei.Size = New System.Drawing.Size(0, 13)
+        Me.lblDatei.TabIndex = 1
+        '
+        'grdImport
+        '
+        Me.grdImport.AllowUserToAddRows = False
+        Me.grdImport.AllowUserToDeleteRows = False
+        Me.grdImport.AllowUserToResizeRows = False
+        Me.grdImport.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.grdImport.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.grdImport.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
+        Me.grdImport.Location = New System.Drawing.Point(6, 18)
+        Me.grdImport.Name = "grdImport"
+        Me.grdImport.RowHeadersVisible = False
+        Me.grdImport.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.grdImport.ShowCellToolTips = False
+        Me.grdImport.Size = New System.Drawing.Size(764, 430)
+        Me.grdImport.TabIndex = 0
+        Me.grdImport.BelletraDGVColsNotInvisible = New String(-1) {}
+        Me.grdImport.BelletraDGVEditColumns = Nothing
+        Me.grdImport.BelletraDGVRegistryKey = "AdrImport_grdImport"
+        Me.grdImport.BelletraDGVSaveOption = BelleTra.Basis.Controls.BelletraDataGridViewSaveOption.kein
+        Me.grdImport.BelletraDGVShowColumnsMenue = False
+        '
+        'TabEinstellungen
+        '
+        Me.TabEinstellungen.Controls.Add(Me.btnSpeichern)
+        Me.TabEinstellungen.Controls.Add(Me.btnLöschen)
+        Me.TabEinstellungen.Controls.Add(Me.btnNeu)
+        Me.TabEinstellungen.Controls.Add(Me.cmbProfile)
+        Me.TabEinstellungen.Controls.Add(Me.Label3)
+        Me.TabEinstellungen.Controls.Add(Me.grpProfildetails)
+        Me.TabEinstellungen.Location = New System.Drawing.Point(4, 22)
+        Me.TabEinstellungen.Name = "TabEinstellungen"
+        Me.TabEinstellungen.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabEinstellungen.Size = New System.Drawing.Size(776, 508)
+        Me.TabEinstellungen.TabIndex = 1
+        Me.TabEinstellungen.Text = "Einstellungen"
+        Me.TabEinstellungen.UseVisualStyleBackColor = True
+        '
+        'btnSpeichern
+        '
+        Me.btnSpeichern.BackColor = System.Drawing.Color.White
+        Me.btnSpeichern.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.btnSpeichern.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(190, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.btnSpeichern.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnSpeichern.ForeColor = System.Drawing.Color.Black
+        Me.btnSpeichern.Image = CType(resources.GetObject("btnSpeichern.Image"), System.Drawing.Image)
+        Me.btnSpeichern.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnSpeichern.Location = New System.Drawing.Point(284, 11)
+        Me.btnSpeichern.Name = "btnSpeichern"
+        Me.btnSpeichern.Size = New System.Drawing.Size(109, 24)
+        Me.btnSpeichern.TabIndex = 5
+        Me.btnSpeichern.Text = "&Speichern"
+        Me.btnSpeichern.TextColor = System.Drawing.Color.Black
+        Me.ToolTip1.SetToolTip(Me.btnSpeichern, "Änderungen am Profil speichern")
+        Me.btnSpeichern.UseVisualStyleBackColor = False
+        Me.btnSpeichern.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnSpeichern.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnSpeichern.Belletra_BorderRadius = 0
+        Me.btnSpeichern.Belletra_BorderSize = 1
+        Me.btnSpeichern.Belletra_UseCustomFlatDesign = False
+        Me.btnSpeichern.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnSpeichern.BelletraClickOnEnter = False
+        Me.btnSpeichern.BelletraImageKey = "Speichern"
+        '
+        'btnLöschen
+        '
+        Me.btnLöschen.BackColor = System.Drawing.Color.White
+        Me.btnLöschen.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.btnLöschen.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(190, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.btnLöschen.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnLöschen.ForeColor = System.Drawing.Color.Black
+        Me.btnLöschen.Image = CType(resources.GetObject("btnLöschen.Image"), System.Drawing.Image)
+        Me.btnLöschen.Location = New System.Drawing.Point(255, 11)
+        Me.btnLöschen.Name = "btnLöschen"
+        Me.btnLöschen.Padding = New System.Windows.Forms.Padding(0, 0, 2, 2)
+        Me.btnLöschen.Size = New System.Drawing.Size(23, 21)
+        Me.btnLöschen.TabIndex = 4
+        Me.btnLöschen.TextColor = System.Drawing.Color.Black
+        Me.ToolTip1.SetToolTip(Me.btnLöschen, "Aktuelles Profil löschen")
+        Me.btnLöschen.UseVisualStyleBackColor = False
+        Me.btnLöschen.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnLöschen.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnLöschen.Belletra_BorderRadius = 0
+        Me.btnLöschen.Belletra_BorderSize = 1
+        Me.btnLöschen.Belletra_UseCustomFlatDesign = False
+        Me.btnLöschen.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnLöschen.BelletraClickOnEnter = False
+        Me.btnLöschen.BelletraImageKey = "Minus"
+        '
+        'btnNeu
+        '
+        Me.btnNeu.BackColor = System.Drawing.Color.White
+        Me.btnNeu.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.btnNeu.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(190, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.btnNeu.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnNeu.ForeColor = System.Drawing.Color.Black
+        Me.btnNeu.Image = CType(resources.GetObject("btnNeu.Image"), System.Drawing.Image)
+        Me.btnNeu.Location = New System.Drawing.Point(221, 11)
+        Me.btnNeu.Name = "btnNeu"
+        Me.btnNeu.Padding = New System.Windows.Forms.Padding(0, 0, 2, 2)
+        Me.btnNeu.Size = New System.Drawing.Size(23, 21)
+        Me.btnNeu.TabIndex = 3
+        Me.btnNeu.TextColor = System.Drawing.Color.Black
+        Me.ToolTip1.SetToolTip(Me.btnNeu, "Neues Profil")
+        Me.btnNeu.UseVisualStyleBackColor = False
+        Me.btnNeu.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnNeu.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnNeu.Belletra_BorderRadius = 0
+        Me.btnNeu.Belletra_BorderSize = 1
+        Me.btnNeu.Belletra_UseCustomFlatDesign = False
+        Me.btnNeu.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnNeu.BelletraClickOnEnter = False
+        Me.btnNeu.BelletraImageKey = "Plus"
+        '
+        'cmbProfile
+        '
+        Me.cmbProfile.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbProfile.FormattingEnabled = True
+        Me.cmbProfile.Location = New System.Drawing.Point(57, 11)
+        Me.cmbProfile.Name = "cmbProfile"
+        Me.cmbProfile.Size = New System.Drawing.Size(158, 21)
+        Me.cmbProfile.TabIndex = 2
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(21, 14)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(30, 13)
+        Me.Label3.TabIndex = 1
+        Me.Label3.Text = "Profil"
+        '
+        'grpProfildetails
+        '
+        Me.grpProfildetails.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.grpProfildetails.Controls.Add(Me.cmbUntergruppe)
+        Me.grpProfildetails.Controls.Add(Me.Label29)
+        Me.grpProfildetails.Controls.Add(Me.grdProfilStellen)
+        Me.grpProfildetails.Controls.Add(Me.btnSpalteneinstellAnzeigen)
+        Me.grpProfildetails.Controls.Add(Me.bNavProfilStellen)
+        Me.grpProfildetails.Controls.Add(Me.btnPlatzhalterExterneBemerkung)
+        Me.grpProfildetails.Controls.Add(Me.btnPlatzhalterInterneBemerkung)
+        Me.grpProfildetails.Controls.Add(Me.btnPlatzhalterWebsite)
+        Me.grpProfildetails.Controls.Add(Me.btnPlatzhalterEMail)
+        Me.grpProfildetails.Controls.Add(Me.btnPlatzhalterMobil)
+        Me.grpProfildetails.Controls.Add(Me.btnPlatzhalterFax)
+        Me.grpProfildetails.Controls.Add(Me.btnPlatzhalterTelefon)
+        Me.grpProfildetails.Controls.Add(Me.btnPlatzhalterOrt)
+        Me.grpProfildetails.Controls.Add(Me.btnPlatzhalterPLZ)
+        Me.grpProfildetails.Controls.Add(Me.btnPlatzhalterLand)
+        Me.grpProfildetails.Controls.Add(Me.btnPlatzhalterStraße)
+        Me.grpProfildetails.Controls.Add(Me.btnPlatzhalterName3)
+        Me.grpProfildetails.Controls.Add(Me.btnPlatzhalterName2)
+        Me.grpProfildetails.Controls.Add(Me.btnPlatzhalterName1)
+        Me.grpProfildetails.Controls.Add(Me.btnPlatzhalterAnrede)
+        Me.grpProfildetails.Controls.Add(Me.btnPlatzhalterSuchname)
+        Me.grpProfildetails.Controls.Add(Me.btnPlatzhalterNummer)
+        Me.grpProfildetails.Controls.Add(Me.txtFeldExterneBemerkung)
+        Me.grpProfildetails.Controls.Add(Me.Label28)
+        Me.grpProfildetails.Controls.Add(Me.txtFeldInterneBemerkung)
+        Me.grpProfildetails.Controls.Add(Me.Label18)
+        Me.grpProfildetails.Controls.Add(Me.txtFeldWebsite)
+        Me.grpProfildetails.Controls.Add(Me.Label19)
+        Me.grpProfildetails.Controls.Add(Me.txtFeldEMail)
+        Me.grpProfildetails.Controls.Add(Me.Label21)
+        Me.grpProfildetails.Controls.Add(Me.txtFeldMobil)
+        Me.grpProfildetails.Controls.Add(Me.Label22)
+        Me.grpProfildetails.Controls.Add(Me.txtFeldFax)
+        Me.grpProfildetails.Controls.Add(Me.Label23)
+        Me.grpProfildetails.Controls.Add(Me.txtFeldTelefon)
+        Me.grpProfildetails.Controls.Add(Me.Label25)
+        Me.grpProfildetails.Controls.Add(Me.txtFeldOrt)
+        Me.grpProfildetails.Controls.Add(Me.Label26)
+        Me.grpProfildetails.Controls.Add(Me.txtFeldPLZ)
+        Me.grpProfildetails.Controls.Add(Me.Label27)
+        Me.grpProfildetails.Controls.Add(Me.txtFeldLand)
+        Me.grpProfildetails.Controls.Add(Me.Label17)
+        Me.grpProfildetails.Controls.Add(Me.txtFeldStraße)
+        Me.grpProfildetails.Controls.Add(Me.Label16)
+        Me.grpProfildetails.Controls.Add(Me.txtFeldName3)
+        Me.grpProfildetails.Controls.Add(Me.Label15)
+        Me.grpProfildetails.Controls.Add(Me.txtFeldName2)
+        Me.grpProfildetails.Controls.Add(Me.Label14)
+        Me.grpProfildetails.Controls.Add(Me.txtFeldName1)
+        Me.grpProfildetails.Controls.Add(Me.Label13)
+        Me.grpProfildetails.Controls.Add(Me.txtFeldAnrede)
+        Me.grpProfildetails.Controls.Add(Me.Label12)
+        Me.grpProfildetails.Controls.Add(Me.txtFeldSuchname)
+        Me.grpProfildetails.Controls.Add(Me.Label11)
+        Me.grpProfildetails.Controls.Add(Me.txtFeldNummer)
+        Me.grpProfildetails.Controls.Add(Me.Label5)
+        Me.grpProfildetails.Controls.Add(Me.chkSpaltenstellenFest)
+        Me.grpProfildetails.Controls.Add(Me.Label24)
+        Me.grpProfildetails.Controls.Add(Me.lblDateiPfadVorschau)
+        Me.grpProfildetails.Controls.Add(Me.btnDateiVorschau)
+        Me.grpProfildetails.Controls.Add(Me.lblGrdVorschauLeer)
+        Me.grpProfildetails.Controls.Add(Me.grdVorschau)
+        Me.grpProfildetails.Controls.Add(Me.Label20)
+        Me.grpProfildetails.Controls.Add(Me.chkErsteZeileAnders)
+        Me.grpProfildetails.Controls.Add(Me.cmbUmschlusszeichen)
+        Me.grpProfildetails.Controls.Add(Me.cmbTrennzeichen)
+        Me.grpProfildetails.Controls.Add(Me.txtProfilname)
+        Me.grpProfildetails.Controls.Add(Me.Label10)
+        Me.grpProfildetails.Controls.Add(Me.Label9)
+        Me.grpProfildetails.Controls.Add(Me.Label8)
+        Me.grpProfildetails.Controls.Add(Me.Label4)
+        Me.grpProfildetails.Location = New System.Drawing.Point(16, 38)
+        Me.grpProfildetails.Name = "grpProfildetails"
+        Me.grpProfildetails.Size = New System.Drawing.Size(737, 461)
+        Me.grpProfildetails.TabIndex = 0
+        Me.grpProfildetails.TabStop = False
+        Me.grpProfildetails.Text = "Profildetails"
+        '
+        'cmbUntergruppe
+        '
+        Me.cmbUntergruppe.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbUntergruppe.FormattingEnabled = True
+        Me.cmbUntergruppe.Location = New System.Drawing.Point(160, 51)
+        Me.cmbUntergruppe.Name = "cmbUntergruppe"
+        Me.cmbUntergruppe.Size = New System.Drawing.Size(151, 21)
+        Me.cmbUntergruppe.TabIndex = 138
+        '
+        'Label29
+        '
+        Me.Label29.AutoSize = True
+        Me.Label29.Location = New System.Drawing.Point(88, 54)
+        Me.Label29.Name = "Label29"
+        Me.Label29.Size = New System.Drawing.Size(66, 13)
+        Me.Label29.TabIndex = 137
+        Me.Label29.Text = "Untergruppe"
+        '
+        'grdProfilStellen
+        '
+        Me.grdProfilStellen.AllowUserToAddRows = False
+        Me.grdProfilStellen.AllowUserToResizeRows = False
+        Me.grdProfilStellen.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.grdProfilStellen.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
+        Me.grdProfilStellen.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle1.BackColor = System.Drawing.Color.White
+        DataGridViewCellStyle1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle1.ForeColor = System.Drawing.SystemColors.ControlText
+        DataGridViewCellStyle1.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle1.SelectionForeColor = System.Drawing.Color.White
+        DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.grdProfilStellen.DefaultCellStyle = DataGridViewCellStyle1
+        Me.grdProfilStellen.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
+        Me.grdProfilStellen.Location = New System.Drawing.Point(322, 17)
+        Me.grdProfilStellen.Name = "grdProfilStellen"
+        Me.grdProfilStellen.ShowCellToolTips = False
+        Me.grdProfilStellen.Size = New System.Drawing.Size(407, 216)
+        Me.grdProfilStellen.TabIndex = 118
+        Me.grdProfilStellen.Tag = "SpaltenstellenFest"
+        Me.grdProfilStellen.BelletraAllowUsersToSortColumns = False
+        Me.grdProfilStellen.BelletraDGVColsNotInvisible = Nothing
+        Me.grdProfilStellen.BelletraDGVEditColumns = Nothing
+        Me.grdProfilStellen.BelletraDGVRegistryKey = ""
+        Me.grdProfilStellen.BelletraDGVSaveOption = BelleTra.Basis.Controls.BelletraDataGridViewSaveOption.kein
+        Me.grdProfilStellen.Visible = False
+        '
+        'btnSpalteneinstellAnzeigen
+        '
+        Me.btnSpalteneinstellAnzeigen.BackColor = System.Drawing.Color.White
+        Me.btnSpalteneinstellAnzeigen.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.btnSpalteneinstellAnzeigen.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(190, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.btnSpalteneinstellAnzeigen.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnSpalteneinstellAnzeigen.ForeColor = System.Drawing.Color.Black
+        Me.btnSpalteneinstellAnzeigen.Location = New System.Drawing.Point(181, 150)
+        Me.btnSpalteneinstellAnzeigen.Name = "btnSpalteneinstellAnzeigen"
+        Me.btnSpalteneinstellAnzeigen.Size = New System.Drawing.Size(107, 23)
+        Me.btnSpalteneinstellAnzeigen.TabIndex = 136
+        Me.btnSpalteneinstellAnzeigen.Text = "Stellen definieren"
+        Me.btnSpalteneinstellAnzeigen.TextColor = System.Drawing.Color.Black
+        Me.btnSpalteneinstellAnzeigen.UseVisualStyleBackColor = False
+        Me.btnSpalteneinstellAnzeigen.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnSpalteneinstellAnzeigen.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnSpalteneinstellAnzeigen.Belletra_BorderRadius = 0
+        Me.btnSpalteneinstellAnzeigen.Belletra_BorderSize = 1
+        Me.btnSpalteneinstellAnzeigen.Belletra_UseCustomFlatDesign = False
+        Me.btnSpalteneinstellAnzeigen.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnSpalteneinstellAnzeigen.BelletraClickOnEnter = False
+        Me.btnSpalteneinstellAnzeigen.BelletraImageKey = Nothing
+        '
+        'bNavProfilStellen
+        '
+        Me.bNavProfilStellen.AddNewItem = Nothing
+        Me.bNavProfilStellen.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.bNavProfilStellen.AutoSize = False
+        Me.bNavProfilStellen.CountItem = Nothing
+        Me.bNavProfilStellen.DeleteItem = Nothing
+        Me.bNavProfilStellen.Dock = System.Windows.Forms.DockStyle.None
+        Me.bNavProfilStellen.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
+        Me.bNavProfilStellen.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BindingNavigatorAddItem, Me.BindingNavigatorDeleteItem})
+        Me.bNavProfilStellen.Location = New System.Drawing.Point(322, 233)
+        Me.bNavProfilStellen.MoveFirstItem = Nothing
+        Me.bNavProfilStellen.MoveLastItem = Nothing
+        Me.bNavProfilStellen.MoveNextItem = Nothing
+        Me.bNavProfilStellen.MovePreviousItem = Nothing
+        Me.bNavProfilStellen.Name = "bNavProfilStellen"
+        Me.bNavProfilStellen.PositionItem = Nothing
+        Me.bNavProfilStellen.Size = New System.Drawing.Size(407, 25)
+        Me.bNavProfilStellen.TabIndex = 83
+        Me.bNavProfilStellen.Tag = "SpaltenstellenFest"
+        Me.bNavProfilStellen.Text = "BelletraBindingNavigator1"
+        '
+        'BindingNavigatorAddItem
+        '
+        Me.BindingNavigatorAddItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.BindingNavigatorAddItem.Image = CType(resources.GetObject("BindingNavigatorAddItem.Image"), System.Drawing.Image)
+        Me.BindingNavigatorAddItem.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.BindingNavigatorAddItem.Name = "BindingNavigatorAddItem"
+        Me.BindingNavigatorAddItem.Size = New System.Drawing.Size(23, 22)
+        Me.BindingNavigatorAddItem.Text = "Neues Feld"
+        Me.BindingNavigatorAddItem.BelletraImageKey = "Plus"
+        '
+        'BindingNavigatorDeleteItem
+        '
+        Me.BindingNavigatorDeleteItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.BindingNavigatorDeleteItem.Image = CType(resources.GetObject("BindingNavigatorDeleteItem.Image"), System.Drawing.Image)
+        Me.BindingNavigatorDeleteItem.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.BindingNavigatorDeleteItem.Name = "BindingNavigatorDeleteItem"
+        Me.BindingNavigatorDeleteItem.Size = New System.Drawing.Size(23, 22)
+        Me.BindingNavigatorDeleteItem.Text = "Feld löschen"
+        Me.BindingNavigatorDeleteItem.BelletraImageKey = "Minus"
+        '
+        'btnPlatzhalterExterneBemerkung
+        '
+        Me.btnPlatzhalterExterneBemerkung.BackColor = System.Drawing.Color.White
+        Me.btnPlatzhalterExterneBemerkung.ForeColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterExterneBemerkung.Location = New System.Drawing.Point(703, 203)
+        Me.btnPlatzhalterExterneBemerkung.Name = "btnPlatzhalterExterneBemerkung"
+        Me.btnPlatzhalterExterneBemerkung.Size = New System.Drawing.Size(26, 24)
+        Me.btnPlatzhalterExterneBemerkung.TabIndex = 135
+        Me.btnPlatzhalterExterneBemerkung.Tag = "txtFeldExterneBemerkung"
+        Me.btnPlatzhalterExterneBemerkung.Text = "..."
+        Me.btnPlatzhalterExterneBemerkung.TextColor = System.Drawing.Color.Black
+        Me.ToolTip1.SetToolTip(Me.btnPlatzhalterExterneBemerkung, "Platzhalter hinzufügen")
+        Me.btnPlatzhalterExterneBemerkung.UseVisualStyleBackColor = False
+        Me.btnPlatzhalterExterneBemerkung.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnPlatzhalterExterneBemerkung.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterExterneBemerkung.Belletra_BorderRadius = 3
+        Me.btnPlatzhalterExterneBemerkung.Belletra_BorderSize = 1
+        Me.btnPlatzhalterExterneBemerkung.Belletra_UseCustomFlatDesign = False
+        Me.btnPlatzhalterExterneBemerkung.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnPlatzhalterExterneBemerkung.BelletraClickOnEnter = False
+        Me.btnPlatzhalterExterneBemerkung.BelletraImageKey = "Plus"
+        Me.btnPlatzhalterExterneBemerkung.Visible = False
+        '
+        'btnPlatzhalterInterneBemerkung
+        '
+        Me.btnPlatzhalterInterneBemerkung.BackColor = System.Drawing.Color.White
+        Me.btnPlatzhalterInterneBemerkung.ForeColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterInterneBemerkung.Location = New System.Drawing.Point(703, 177)
+        Me.btnPlatzhalterInterneBemerkung.Name = "btnPlatzhalterInterneBemerkung"
+        Me.btnPlatzhalterInterneBemerkung.Size = New System.Drawing.Size(26, 24)
+        Me.btnPlatzhalterInterneBemerkung.TabIndex = 134
+        Me.btnPlatzhalterInterneBemerkung.Tag = "txtFeldInterneBemerkung"
+        Me.btnPlatzhalterInterneBemerkung.Text = "..."
+        Me.btnPlatzhalterInterneBemerkung.TextColor = System.Drawing.Color.Black
+        Me.ToolTip1.SetToolTip(Me.btnPlatzhalterInterneBemerkung, "Platzhalter hinzufügen")
+        Me.btnPlatzhalterInterneBemerkung.UseVisualStyleBackColor = False
+        Me.btnPlatzhalterInterneBemerkung.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnPlatzhalterInterneBemerkung.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterInterneBemerkung.Belletra_BorderRadius = 3
+        Me.btnPlatzhalterInterneBemerkung.Belletra_BorderSize = 1
+        Me.btnPlatzhalterInterneBemerkung.Belletra_UseCustomFlatDesign = False
+        Me.btnPlatzhalterInterneBemerkung.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnPlatzhalterInterneBemerkung.BelletraClickOnEnter = False
+        Me.btnPlatzhalterInterneBemerkung.BelletraImageKey = "Plus"
+        '
+        'btnPlatzhalterWebsite
+        '
+        Me.btnPlatzhalterWebsite.BackColor = System.Drawing.Color.White
+        Me.btnPlatzhalterWebsite.ForeColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterWebsite.Location = New System.Drawing.Point(703, 151)
+        Me.btnPlatzhalterWebsite.Name = "btnPlatzhalterWebsite"
+        Me.btnPlatzhalterWebsite.Size = New System.Drawing.Size(26, 24)
+        Me.btnPlatzhalterWebsite.TabIndex = 133
+        Me.btnPlatzhalterWebsite.Tag = "txtFeldWebsite"
+        Me.btnPlatzhalterWebsite.Text = "..."
+        Me.btnPlatzhalterWebsite.TextColor = System.Drawing.Color.Black
+        Me.ToolTip1.SetToolTip(Me.btnPlatzhalterWebsite, "Platzhalter hinzufügen")
+        Me.btnPlatzhalterWebsite.UseVisualStyleBackColor = False
+        Me.btnPlatzhalterWebsite.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnPlatzhalterWebsite.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterWebsite.Belletra_BorderRadius = 3
+        Me.btnPlatzhalterWebsite.Belletra_BorderSize = 1
+        Me.btnPlatzhalterWebsite.Belletra_UseCustomFlatDesign = False
+        Me.btnPlatzhalterWebsite.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnPlatzhalterWebsite.BelletraClickOnEnter = False
+        Me.btnPlatzhalterWebsite.BelletraImageKey = "Plus"
+        '
+        'btnPlatzhalterEMail
+        '
+        Me.btnPlatzhalterEMail.BackColor = System.Drawing.Color.White
+        Me.btnPlatzhalterEMail.ForeColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterEMail.Location = New System.Drawing.Point(703, 125)
+        Me.btnPlatzhalterEMail.Name = "btnPlatzhalterEMail"
+        Me.btnPlatzhalterEMail.Size = New System.Drawing.Size(26, 24)
+        Me.btnPlatzhalterEMail.TabIndex = 132
+        Me.btnPlatzhalterEMail.Tag = "txtFeldEMail"
+        Me.btnPlatzhalterEMail.Text = "..."
+        Me.btnPlatzhalterEMail.TextColor = System.Drawing.Color.Black
+        Me.ToolTip1.SetToolTip(Me.btnPlatzhalterEMail, "Platzhalter hinzufügen")
+        Me.btnPlatzhalterEMail.UseVisualStyleBackColor = False
+        Me.btnPlatzhalterEMail.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnPlatzhalterEMail.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterEMail.Belletra_BorderRadius = 3
+        Me.btnPlatzhalterEMail.Belletra_BorderSize = 1
+        Me.btnPlatzhalterEMail.Belletra_UseCustomFlatDesign = False
+        Me.btnPlatzhalterEMail.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnPlatzhalterEMail.BelletraClickOnEnter = False
+        Me.btnPlatzhalterEMail.BelletraImageKey = "Plus"
+        '
+        'btnPlatzhalterMobil
+        '
+        Me.btnPlatzhalterMobil.BackColor = System.Drawing.Color.White
+        Me.btnPlatzhalterMobil.ForeColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterMobil.Location = New System.Drawing.Point(703, 99)
+        Me.btnPlatzhalterMobil.Name = "btnPlatzhalterMobil"
+        Me.btnPlatzhalterMobil.Size = New System.Drawing.Size(26, 24)
+        Me.btnPlatzhalterMobil.TabIndex = 131
+        Me.btnPlatzhalterMobil.Tag = "txtFeldMobil"
+        Me.btnPlatzhalterMobil.Text = "..."
+        Me.btnPlatzhalterMobil.TextColor = System.Drawing.Color.Black
+        Me.ToolTip1.SetToolTip(Me.btnPlatzhalterMobil, "Platzhalter hinzufügen")
+        Me.btnPlatzhalterMobil.UseVisualStyleBackColor = False
+        Me.btnPlatzhalterMobil.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnPlatzhalterMobil.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterMobil.Belletra_BorderRadius = 3
+        Me.btnPlatzhalterMobil.Belletra_BorderSize = 1
+        Me.btnPlatzhalterMobil.Belletra_UseCustomFlatDesign = False
+        Me.btnPlatzhalterMobil.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnPlatzhalterMobil.BelletraClickOnEnter = False
+        Me.btnPlatzhalterMobil.BelletraImageKey = "Plus"
+        '
+        'btnPlatzhalterFax
+        '
+        Me.btnPlatzhalterFax.BackColor = System.Drawing.Color.White
+        Me.btnPlatzhalterFax.ForeColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterFax.Location = New System.Drawing.Point(703, 73)
+        Me.btnPlatzhalterFax.Name = "btnPlatzhalterFax"
+        Me.btnPlatzhalterFax.Size = New System.Drawing.Size(26, 24)
+        Me.btnPlatzhalterFax.TabIndex = 130
+        Me.btnPlatzhalterFax.Tag = "txtFeldFax"
+        Me.btnPlatzhalterFax.Text = "..."
+        Me.btnPlatzhalterFax.TextColor = System.Drawing.Color.Black
+        Me.ToolTip1.SetToolTip(Me.btnPlatzhalterFax, "Platzhalter hinzufügen")
+        Me.btnPlatzhalterFax.UseVisualStyleBackColor = False
+        Me.btnPlatzhalterFax.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnPlatzhalterFax.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterFax.Belletra_BorderRadius = 3
+        Me.btnPlatzhalterFax.Belletra_BorderSize = 1
+        Me.btnPlatzhalterFax.Belletra_UseCustomFlatDesign = False
+        Me.btnPlatzhalterFax.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnPlatzhalterFax.BelletraClickOnEnter = False
+        Me.btnPlatzhalterFax.BelletraImageKey = "Plus"
+        '
+        'btnPlatzhalterTelefon
+        '
+        Me.btnPlatzhalterTelefon.BackColor = System.Drawing.Color.White
+        Me.btnPlatzhalterTelefon.ForeColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterTelefon.Location = New System.Drawing.Point(703, 47)
+        Me.btnPlatzhalterTelefon.Name = "btnPlatzhalterTelefon"
+        Me.btnPlatzhalterTelefon.Size = New System.Drawing.Size(26, 24)
+        Me.btnPlatzhalterTelefon.TabIndex = 129
+        Me.btnPlatzhalterTelefon.Tag = "txtFeldTelefon"
+        Me.btnPlatzhalterTelefon.Text = "..."
+        Me.btnPlatzhalterTelefon.TextColor = System.Drawing.Color.Black
+        Me.ToolTip1.SetToolTip(Me.btnPlatzhalterTelefon, "Platzhalter hinzufügen")
+        Me.btnPlatzhalterTelefon.UseVisualStyleBackColor = False
+        Me.btnPlatzhalterTelefon.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnPlatzhalterTelefon.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterTelefon.Belletra_BorderRadius = 3
+        Me.btnPlatzhalterTelefon.Belletra_BorderSize = 1
+        Me.btnPlatzhalterTelefon.Belletra_UseCustomFlatDesign = False
+        Me.btnPlatzhalterTelefon.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnPlatzhalterTelefon.BelletraClickOnEnter = False
+        Me.btnPlatzhalterTelefon.BelletraImageKey = "Plus"
+        '
+        'btnPlatzhalterOrt
+        '
+        Me.btnPlatzhalterOrt.BackColor = System.Drawing.Color.White
+        Me.btnPlatzhalterOrt.ForeColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterOrt.Location = New System.Drawing.Point(703, 21)
+        Me.btnPlatzhalterOrt.Name = "btnPlatzhalterOrt"
+        Me.btnPlatzhalterOrt.Size = New System.Drawing.Size(26, 24)
+        Me.btnPlatzhalterOrt.TabIndex = 128
+        Me.btnPlatzhalterOrt.Tag = "txtFeldOrt"
+        Me.btnPlatzhalterOrt.Text = "..."
+        Me.btnPlatzhalterOrt.TextColor = System.Drawing.Color.Black
+        Me.ToolTip1.SetToolTip(Me.btnPlatzhalterOrt, "Platzhalter hinzufügen")
+        Me.btnPlatzhalterOrt.UseVisualStyleBackColor = False
+        Me.btnPlatzhalterOrt.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnPlatzhalterOrt.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterOrt.Belletra_BorderRadius = 3
+        Me.btnPlatzhalterOrt.Belletra_BorderSize = 1
+        Me.btnPlatzhalterOrt.Belletra_UseCustomFlatDesign = False
+        Me.btnPlatzhalterOrt.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnPlatzhalterOrt.BelletraClickOnEnter = False
+        Me.btnPlatzhalterOrt.BelletraImageKey = "Plus"
+        '
+        'btnPlatzhalterPLZ
+        '
+        Me.btnPlatzhalterPLZ.BackColor = System.Drawing.Color.White
+        Me.btnPlatzhalterPLZ.ForeColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterPLZ.Location = New System.Drawing.Point(482, 229)
+        Me.btnPlatzhalterPLZ.Name = "btnPlatzhalterPLZ"
+        Me.btnPlatzhalterPLZ.Size = New System.Drawing.Size(26, 24)
+        Me.btnPlatzhalterPLZ.TabIndex = 127
+        Me.btnPlatzhalterPLZ.Tag = "txtFeldPLZ"
+        Me.btnPlatzhalterPLZ.Text = "..."
+        Me.btnPlatzhalterPLZ.TextColor = System.Drawing.Color.Black
+        Me.ToolTip1.SetToolTip(Me.btnPlatzhalterPLZ, "Platzhalter hinzufügen")
+        Me.btnPlatzhalterPLZ.UseVisualStyleBackColor = False
+        Me.btnPlatzhalterPLZ.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnPlatzhalterPLZ.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterPLZ.Belletra_BorderRadius = 3
+        Me.btnPlatzhalterPLZ.Belletra_BorderSize = 1
+        Me.btnPlatzhalterPLZ.Belletra_UseCustomFlatDesign = False
+        Me.btnPlatzhalterPLZ.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnPlatzhalterPLZ.BelletraClickOnEnter = False
+        Me.btnPlatzhalterPLZ.BelletraImageKey = "Plus"
+        '
+        'btnPlatzhalterLand
+        '
+        Me.btnPlatzhalterLand.BackColor = System.Drawing.Color.White
+        Me.btnPlatzhalterLand.ForeColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterLand.Location = New System.Drawing.Point(482, 203)
+        Me.btnPlatzhalterLand.Name = "btnPlatzhalterLand"
+        Me.btnPlatzhalterLand.Size = New System.Drawing.Size(26, 24)
+        Me.btnPlatzhalterLand.TabIndex = 126
+        Me.btnPlatzhalterLand.Tag = "txtFeldLand"
+        Me.btnPlatzhalterLand.Text = "..."
+        Me.btnPlatzhalterLand.TextColor = System.Drawing.Color.Black
+        Me.ToolTip1.SetToolTip(Me.btnPlatzhalterLand, "Platzhalter hinzufügen")
+        Me.btnPlatzhalterLand.UseVisualStyleBackColor = False
+        Me.btnPlatzhalterLand.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnPlatzhalterLand.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterLand.Belletra_BorderRadius = 3
+        Me.btnPlatzhalterLand.Belletra_BorderSize = 1
+        Me.btnPlatzhalterLand.Belletra_UseCustomFlatDesign = False
+        Me.btnPlatzhalterLand.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnPlatzhalterLand.BelletraClickOnEnter = False
+        Me.btnPlatzhalterLand.BelletraImageKey = "Plus"
+        '
+        'btnPlatzhalterStraße
+        '
+        Me.btnPlatzhalterStraße.BackColor = System.Drawing.Color.White
+        Me.btnPlatzhalterStraße.ForeColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterStraße.Location = New System.Drawing.Point(482, 177)
+        Me.btnPlatzhalterStraße.Name = "btnPlatzhalterStraße"
+        Me.btnPlatzhalterStraße.Size = New System.Drawing.Size(26, 24)
+        Me.btnPlatzhalterStraße.TabIndex = 125
+        Me.btnPlatzhalterStraße.Tag = "txtFeldStraße"
+        Me.btnPlatzhalterStraße.Text = "..."
+        Me.btnPlatzhalterStraße.TextColor = System.Drawing.Color.Black
+        Me.ToolTip1.SetToolTip(Me.btnPlatzhalterStraße, "Platzhalter hinzufügen")
+        Me.btnPlatzhalterStraße.UseVisualStyleBackColor = False
+        Me.btnPlatzhalterStraße.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnPlatzhalterStraße.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterStraße.Belletra_BorderRadius = 3
+        Me.btnPlatzhalterStraße.Belletra_BorderSize = 1
+        Me.btnPlatzhalterStraße.Belletra_UseCustomFlatDesign = False
+        Me.btnPlatzhalterStraße.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnPlatzhalterStraße.BelletraClickOnEnter = False
+        Me.btnPlatzhalterStraße.BelletraImageKey = "Plus"
+        '
+        'btnPlatzhalterName3
+        '
+        Me.btnPlatzhalterName3.BackColor = System.Drawing.Color.White
+        Me.btnPlatzhalterName3.ForeColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterName3.Location = New System.Drawing.Point(482, 151)
+        Me.btnPlatzhalterName3.Name = "btnPlatzhalterName3"
+        Me.btnPlatzhalterName3.Size = New System.Drawing.Size(26, 24)
+        Me.btnPlatzhalterName3.TabIndex = 124
+        Me.btnPlatzhalterName3.Tag = "txtFeldName3"
+        Me.btnPlatzhalterName3.Text = "..."
+        Me.btnPlatzhalterName3.TextColor = System.Drawing.Color.Black
+        Me.ToolTip1.SetToolTip(Me.btnPlatzhalterName3, "Platzhalter hinzufügen")
+        Me.btnPlatzhalterName3.UseVisualStyleBackColor = False
+        Me.btnPlatzhalterName3.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnPlatzhalterName3.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterName3.Belletra_BorderRadius = 3
+        Me.btnPlatzhalterName3.Belletra_BorderSize = 1
+        Me.btnPlatzhalterName3.Belletra_UseCustomFlatDesign = False
+        Me.btnPlatzhalterName3.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnPlatzhalterName3.BelletraClickOnEnter = False
+        Me.btnPlatzhalterName3.BelletraImageKey = "Plus"
+        '
+        'btnPlatzhalterName2
+        '
+        Me.btnPlatzhalterName2.BackColor = System.Drawing.Color.White
+        Me.btnPlatzhalterName2.ForeColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterName2.Location = New System.Drawing.Point(482, 125)
+        Me.btnPlatzhalterName2.Name = "btnPlatzhalterName2"
+        Me.btnPlatzhalterName2.Size = New System.Drawing.Size(26, 24)
+        Me.btnPlatzhalterName2.TabIndex = 123
+        Me.btnPlatzhalterName2.Tag = "txtFeldName2"
+        Me.btnPlatzhalterName2.Text = "..."
+        Me.btnPlatzhalterName2.TextColor = System.Drawing.Color.Black
+        Me.ToolTip1.SetToolTip(Me.btnPlatzhalterName2, "Platzhalter hinzufügen")
+        Me.btnPlatzhalterName2.UseVisualStyleBackColor = False
+        Me.btnPlatzhalterName2.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnPlatzhalterName2.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterName2.Belletra_BorderRadius = 3
+        Me.btnPlatzhalterName2.Belletra_BorderSize = 1
+        Me.btnPlatzhalterName2.Belletra_UseCustomFlatDesign = False
+        Me.btnPlatzhalterName2.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnPlatzhalterName2.BelletraClickOnEnter = False
+        Me.btnPlatzhalterName2.BelletraImageKey = "Plus"
+        '
+        'btnPlatzhalterName1
+        '
+        Me.btnPlatzhalterName1.BackColor = System.Drawing.Color.White
+        Me.btnPlatzhalterName1.ForeColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterName1.Location = New System.Drawing.Point(482, 99)
+        Me.btnPlatzhalterName1.Name = "btnPlatzhalterName1"
+        Me.btnPlatzhalterName1.Size = New System.Drawing.Size(26, 24)
+        Me.btnPlatzhalterName1.TabIndex = 122
+        Me.btnPlatzhalterName1.Tag = "txtFeldName1"
+        Me.btnPlatzhalterName1.Text = "..."
+        Me.btnPlatzhalterName1.TextColor = System.Drawing.Color.Black
+        Me.ToolTip1.SetToolTip(Me.btnPlatzhalterName1, "Platzhalter hinzufügen")
+        Me.btnPlatzhalterName1.UseVisualStyleBackColor = False
+        Me.btnPlatzhalterName1.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnPlatzhalterName1.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterName1.Belletra_BorderRadius = 3
+        Me.btnPlatzhalterName1.Belletra_BorderSize = 1
+        Me.btnPlatzhalterName1.Belletra_UseCustomFlatDesign = False
+        Me.btnPlatzhalterName1.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnPlatzhalterName1.BelletraClickOnEnter = False
+        Me.btnPlatzhalterName1.BelletraImageKey = "Plus"
+        '
+        'btnPlatzhalterAnrede
+        '
+        Me.btnPlatzhalterAnrede.BackColor = System.Drawing.Color.White
+        Me.btnPlatzhalterAnrede.ForeColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterAnrede.Location = New System.Drawing.Point(482, 73)
+        Me.btnPlatzhalterAnrede.Name = "btnPlatzhalterAnrede"
+        Me.btnPlatzhalterAnrede.Size = New System.Drawing.Size(26, 24)
+        Me.btnPlatzhalterAnrede.TabIndex = 121
+        Me.btnPlatzhalterAnrede.Tag = "txtFeldAnrede"
+        Me.btnPlatzhalterAnrede.Text = "..."
+        Me.btnPlatzhalterAnrede.TextColor = System.Drawing.Color.Black
+        Me.ToolTip1.SetToolTip(Me.btnPlatzhalterAnrede, "Platzhalter hinzufügen")
+        Me.btnPlatzhalterAnrede.UseVisualStyleBackColor = False
+        Me.btnPlatzhalterAnrede.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnPlatzhalterAnrede.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterAnrede.Belletra_BorderRadius = 3
+        Me.btnPlatzhalterAnrede.Belletra_BorderSize = 1
+        Me.btnPlatzhalterAnrede.Belletra_UseCustomFlatDesign = False
+        Me.btnPlatzhalterAnrede.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnPlatzhalterAnrede.BelletraClickOnEnter = False
+        Me.btnPlatzhalterAnrede.BelletraImageKey = "Plus"
+        '
+        'btnPlatzhalterSuchname
+        '
+        Me.btnPlatzhalterSuchname.BackColor = System.Drawing.Color.White
+        Me.btnPlatzhalterSuchname.ForeColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterSuchname.Location = New System.Drawing.Point(482, 47)
+        Me.btnPlatzhalterSuchname.Name = "btnPlatzhalterSuchname"
+        Me.btnPlatzhalterSuchname.Size = New System.Drawing.Size(26, 24)
+        Me.btnPlatzhalterSuchname.TabIndex = 120
+        Me.btnPlatzhalterSuchname.Tag = "txtFeldSuchname"
+        Me.btnPlatzhalterSuchname.Text = "..."
+        Me.btnPlatzhalterSuchname.TextColor = System.Drawing.Color.Black
+        Me.ToolTip1.SetToolTip(Me.btnPlatzhalterSuchname, "Platzhalter hinzufügen")
+        Me.btnPlatzhalterSuchname.UseVisualStyleBackColor = False
+        Me.btnPlatzhalterSuchname.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnPlatzhalterSuchname.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterSuchname.Belletra_BorderRadius = 3
+        Me.btnPlatzhalterSuchname.Belletra_BorderSize = 1
+        Me.btnPlatzhalterSuchname.Belletra_UseCustomFlatDesign = False
+        Me.btnPlatzhalterSuchname.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnPlatzhalterSuchname.BelletraClickOnEnter = False
+        Me.btnPlatzhalterSuchname.BelletraImageKey = "Plus"
+        '
+        'btnPlatzhalterNummer
+        '
+        Me.btnPlatzhalterNummer.BackColor = System.Drawing.Color.White
+        Me.btnPlatzhalterNummer.ForeColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterNummer.Location = New System.Drawing.Point(482, 21)
+        Me.btnPlatzhalterNummer.Name = "btnPlatzhalterNummer"
+        Me.btnPlatzhalterNummer.Size = New System.Drawing.Size(26, 24)
+        Me.btnPlatzhalterNummer.TabIndex = 119
+        Me.btnPlatzhalterNummer.Tag = "txtFeldNummer"
+        Me.btnPlatzhalterNummer.Text = "..."
+        Me.btnPlatzhalterNummer.TextColor = System.Drawing.Color.Black
+        Me.ToolTip1.SetToolTip(Me.btnPlatzhalterNummer, "Platzhalter hinzufügen")
+        Me.btnPlatzhalterNummer.UseVisualStyleBackColor = False
+        Me.btnPlatzhalterNummer.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnPlatzhalterNummer.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnPlatzhalterNummer.Belletra_BorderRadius = 3
+        Me.btnPlatzhalterNummer.Belletra_BorderSize = 1
+        Me.btnPlatzhalterNummer.Belletra_UseCustomFlatDesign = False
+        Me.btnPlatzhalterNummer.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnPlatzhalterNummer.BelletraClickOnEnter = False
+        Me.btnPlatzhalterNummer.BelletraImageKey = "Plus"
+        '
+        'txtFeldExterneBemerkung
+        '
+        Me.txtFeldExterneBemerkung.Location = New System.Drawing.Point(605, 207)
+        Me.txtFeldExterneBemerkung.Name = "txtFeldExterneBemerkung"
+        Me.txtFeldExterneBemerkung.Size = New System.Drawing.Size(96, 20)
+        Me.txtFeldExterneBemerkung.TabIndex = 117
+        Me.txtFeldExterneBemerkung.BelletraDataBoundProzentBox = False
+        Me.txtFeldExterneBemerkung.BelletraFormatEnabled = False
+        Me.txtFeldExterneBemerkung.BelletraFormatString = "#,##0.00"
+        Me.txtFeldExterneBemerkung.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
+        Me.txtFeldExterneBemerkung.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtFeldExterneBemerkung.BelletraOnFocusTextSelected = False
+        Me.txtFeldExterneBemerkung.BelletraProzentAusgabeAktivieren = False
+        Me.txtFeldExterneBemerkung.BelletraProzentText = "0,00000"
+        Me.txtFeldExterneBemerkung.BelletraSetDefaultValue = True
+        Me.txtFeldExterneBemerkung.BelletraWinContextMenuEnabled = True
+        Me.txtFeldExterneBemerkung.Visible = False
+        '
+        'Label28
+        '
+        Me.Label28.AutoSize = True
+        Me.Label28.Location = New System.Drawing.Point(515, 210)
+        Me.Label28.Name = "Label28"
+        Me.Label28.Size = New System.Drawing.Size(84, 13)
+        Me.Label28.TabIndex = 116
+        Me.Label28.Text = "externe Bemerk."
+        Me.Label28.Visible = False
+        '
+        'txtFeldInterneBemerkung
+        '
+        Me.txtFeldInterneBemerkung.Location = New System.Drawing.Point(605, 181)
+        Me.txtFeldInterneBemerkung.Name = "txtFeldInterneBemerkung"
+        Me.txtFeldInterneBemerkung.Size = New System.Drawing.Size(96, 20)
+        Me.txtFeldInterneBemerkung.TabIndex = 115
+        Me.txtFeldInterneBemerkung.BelletraDataBoundProzentBox = False
+        Me.txtFeldInterneBemerkung.BelletraFormatEnabled = False
+        Me.txtFeldInterneBemerkung.BelletraFormatString = "#,##0.00"
+        Me.txtFeldInterneBemerkung.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
+        Me.txtFeldInterneBemerkung.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtFeldInterneBemerkung.BelletraOnFocusTextSelected = False
+        Me.txtFeldInterneBemerkung.BelletraProzentAusgabeAktivieren = False
+        Me.txtFeldInterneBemerkung.BelletraProzentText = "0,00000"
+        Me.txtFeldInterneBemerkung.BelletraSetDefaultValue = True
+        Me.txtFeldInterneBemerkung.BelletraWinContextMenuEnabled = True
+        '
+        'Label18
+        '
+        Me.Label18.AutoSize = True
+        Me.Label18.Location = New System.Drawing.Point(538, 184)
+        Me.Label18.Name = "Label18"
+        Me.Label18.Size = New System.Drawing.Size(61, 13)
+        Me.Label18.TabIndex = 114
+        Me.Label18.Text = "Bemerkung"
+        '
+        'txtFeldWebsite
+        '
+        Me.txtFeldWebsite.Location = New System.Drawing.Point(605, 155)
+        Me.txtFeldWebsite.Name = "txtFeldWebsite"
+        Me.txtFeldWebsite.Size = New System.Drawing.Size(96, 20)
+        Me.txtFeldWebsite.TabIndex = 113
+        Me.txtFeldWebsite.BelletraDataBoundProzentBox = False
+        Me.txtFeldWebsite.BelletraFormatEnabled = False
+        Me.txtFeldWebsite.BelletraFormatString = "#,##0.00"
+        Me.txtFeldWebsite.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
+        Me.txtFeldWebsite.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtFeldWebsite.BelletraOnFocusTextSelected = False
+        Me.txtFeldWebsite.BelletraProzentAusgabeAktivieren = False
+        Me.txtFeldWebsite.BelletraProzentText = "0,00000"
+        Me.txtFeldWebsite.BelletraSetDefaultValue = True
+        Me.txtFeldWebsite.BelletraWinContextMenuEnabled = True
+        '
+        'Label19
+        '
+        Me.Label19.AutoSize = True
+        Me.Label19.Location = New System.Drawing.Point(553, 158)
+        Me.Label19.Name = "Label19"
+        Me.Label19.Size = New System.Drawing.Size(46, 13)
+        Me.Label19.TabIndex = 112
+        Me.Label19.Text = "Website"
+        '
+        'txtFeldEMail
+        '
+        Me.txtFeldEMail.Location = New System.Drawing.Point(605, 129)
+        Me.txtFeldEMail.Name = "txtFeldEMail"
+        Me.txtFeldEMail.Size = New System.Drawing.Size(96, 20)
+        Me.txtFeldEMail.TabIndex = 111
+        Me.txtFeldEMail.BelletraDataBoundProzentBox = False
+        Me.txtFeldEMail.BelletraFormatEnabled = False
+        Me.txtFeldEMail.BelletraFormatString = "#,##0.00"
+        Me.txtFeldEMail.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
+        Me.txtFeldEMail.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtFeldEMail.BelletraOnFocusTextSelected = False
+        Me.txtFeldEMail.BelletraProzentAusgabeAktivieren = False
+        Me.txtFeldEMail.BelletraProzentText = "0,00000"
+        Me.txtFeldEMail.BelletraSetDefaultValue = True
+        Me.txtFeldEMail.BelletraWinContextMenuEnabled = True
+        '
+        'Label21
+        '
+        Me.Label21.AutoSize = True
+        Me.Label21.Location = New System.Drawing.Point(563, 132)
+        Me.Label21.Name = "Label21"
+        Me.Label21.Size = New System.Drawing.Size(36, 13)
+        Me.Label21.TabIndex = 110
+        Me.Label21.Text = "E-Mail"
+        '
+        'txtFeldMobil
+        '
+        Me.txtFeldMobil.Location = New System.Drawing.Point(605, 103)
+        Me.txtFeldMobil.Name = "txtFeldMobil"
+        Me.txtFeldMobil.Size = New System.Drawing.Size(96, 20)
+        Me.txtFeldMobil.TabIndex = 109
+        Me.txtFeldMobil.BelletraDataBoundProzentBox = False
+        Me.txtFeldMobil.BelletraFormatEnabled = False
+        Me.txtFeldMobil.BelletraFormatString = "#,##0.00"
+        Me.txtFeldMobil.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
+        Me.txtFeldMobil.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtFeldMobil.BelletraOnFocusTextSelected = False
+        Me.txtFeldMobil.BelletraProzentAusgabeAktivieren = False
+        Me.txtFeldMobil.BelletraProzentText = "0,00000"
+        Me.txtFeldMobil.BelletraSetDefaultValue = True
+        Me.txtFeldMobil.BelletraWinContextMenuEnabled = True
+        '
+        'Label22
+        '
+        Me.Label22.AutoSize = True
+        Me.Label22.Location = New System.Drawing.Point(567, 106)
+        Me.Label22.Name = "Label22"
+        Me.Label22.Size = New System.Drawing.Size(32, 13)
+        Me.Label22.TabIndex = 108
+        Me.Label22.Text = "Mobil"
+        '
+        'txtFeldFax
+        '
+        Me.txtFeldFax.Location = New System.Drawing.Point(605, 77)
+        Me.txtFeldFax.Name = "txtFeldFax"
+        Me.txtFeldFax.Size = New System.Drawing.Size(96, 20)
+        Me.txtFeldFax.TabIndex = 107
+        Me.txtFeldFax.BelletraDataBoundProzentBox = False
+        Me.txtFeldFax.BelletraFormatEnabled = False
+        Me.txtFeldFax.BelletraFormatString = "#,##0.00"
+        Me.txtFeldFax.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
+        Me.txtFeldFax.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtFeldFax.BelletraOnFocusTextSelected = False
+        Me.txtFeldFax.BelletraProzentAusgabeAktivieren = False
+        Me.txtFeldFax.BelletraProzentText = "0,00000"
+        Me.txtFeldFax.BelletraSetDefaultValue = True
+        Me.txtFeldFax.BelletraWinContextMenuEnabled = True
+        '
+        'Label23
+        '
+        Me.Label23.AutoSize = True
+        Me.Label23.Location = New System.Drawing.Point(575, 80)
+        Me.Label23.Name = "Label23"
+        Me.Label23.Size = New System.Drawing.Size(24, 13)
+        Me.Label23.TabIndex = 106
+        Me.Label23.Text = "Fax"
+        '
+        'txtFeldTelefon
+        '
+        Me.txtFeldTelefon.Location = New System.Drawing.Point(605, 51)
+        Me.txtFeldTelefon.Name = "txtFeldTelefon"
+        Me.txtFeldTelefon.Size = New System.Drawing.Size(96, 20)
+        Me.txtFeldTelefon.TabIndex = 105
+        Me.txtFeldTelefon.BelletraDataBoundProzentBox = False
+        Me.txtFeldTelefon.BelletraFormatEnabled = False
+        Me.txtFeldTelefon.BelletraFormatString = "#,##0.00"
+        Me.txtFeldTelefon.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
+        Me.txtFeldTelefon.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtFeldTelefon.BelletraOnFocusTextSelected = False
+        Me.txtFeldTelefon.BelletraProzentAusgabeAktivieren = False
+        Me.txtFeldTelefon.BelletraProzentText = "0,00000"
+        Me.txtFeldTelefon.BelletraSetDefaultValue = True
+        Me.txtFeldTelefon.BelletraWinContextMenuEnabled = True
+        '
+        'Label25
+        '
+        Me.Label25.AutoSize = True
+        Me.Label25.Location = New System.Drawing.Point(556, 54)
+        Me.Label25.Name = "Label25"
+        Me.Label25.Size = New System.Drawing.Size(43, 13)
+        Me.Label25.TabIndex = 104
+        Me.Label25.Text = "Telefon"
+        '
+        'txtFeldOrt
+        '
+        Me.txtFeldOrt.Location = New System.Drawing.Point(605, 25)
+        Me.txtFeldOrt.Name = "txtFeldOrt"
+        Me.txtFeldOrt.Size = New System.Drawing.Size(96, 20)
+        Me.txtFeldOrt.TabIndex = 103
+        Me.txtFeldOrt.BelletraDataBoundProzentBox = False
+        Me.txtFeldOrt.BelletraFormatEnabled = False
+        Me.txtFeldOrt.BelletraFormatString = "#,##0.00"
+        Me.txtFeldOrt.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
+        Me.txtFeldOrt.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtFeldOrt.BelletraOnFocusTextSelected = False
+        Me.txtFeldOrt.BelletraProzentAusgabeAktivieren = False
+        Me.txtFeldOrt.BelletraProzentText = "0,00000"
+        Me.txtFeldOrt.BelletraSetDefaultValue = True
+        Me.txtFeldOrt.BelletraWinContextMenuEnabled = True
+        '
+        'Label26
+        '
+        Me.Label26.AutoSize = True
+        Me.Label26.Location = New System.Drawing.Point(578, 28)
+        Me.Label26.Name = "Label26"
+        Me.Label26.Size = New System.Drawing.Size(21, 13)
+        Me.Label26.TabIndex = 102
+        Me.Label26.Text = "Ort"
+        '
+        'txtFeldPLZ
+        '
+        Me.txtFeldPLZ.Location = New System.Drawing.Point(384, 233)
+        Me.txtFeldPLZ.Name = "txtFeldPLZ"
+        Me.txtFeldPLZ.Size = New System.Drawing.Size(96, 20)
+        Me.txtFeldPLZ.TabIndex = 101
+        Me.txtFeldPLZ.BelletraDataBoundProzentBox = False
+        Me.txtFeldPLZ.BelletraFormatEnabled = False
+        Me.txtFeldPLZ.BelletraFormatString = "#,##0.00"
+        Me.txtFeldPLZ.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
+        Me.txtFeldPLZ.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtFeldPLZ.BelletraOnFocusTextSelected = False
+        Me.txtFeldPLZ.BelletraProzentAusgabeAktivieren = False
+        Me.txtFeldPLZ.BelletraProzentText = "0,00000"
+        Me.txtFeldPLZ.BelletraSetDefaultValue = True
+        Me.txtFeldPLZ.BelletraWinContextMenuEnabled = True
+        '
+        'Label27
+        '
+        Me.Label27.AutoSize = True
+        Me.Label27.Location = New System.Drawing.Point(350, 236)
+        Me.Label27.Name = "Label27"
+        Me.Label27.Size = New System.Drawing.Size(27, 13)
+        Me.Label27.TabIndex = 100
+        Me.Label27.Text = "PLZ"
+        '
+        'txtFeldLand
+        '
+        Me.txtFeldLand.Location = New System.Drawing.Point(384, 207)
+        Me.txtFeldLand.Name = "txtFeldLand"
+        Me.txtFeldLand.Size = New System.Drawing.Size(96, 20)
+        Me.txtFeldLand.TabIndex = 99
+        Me.txtFeldLand.BelletraDataBoundProzentBox = False
+        Me.txtFeldLand.BelletraFormatEnabled = False
+        Me.txtFeldLand.BelletraFormatString = "#,##0.00"
+        Me.txtFeldLand.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
+        Me.txtFeldLand.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtFeldLand.BelletraOnFocusTextSelected = False
+        Me.txtFeldLand.BelletraProzentAusgabeAktivieren = False
+        Me.txtFeldLand.BelletraProzentText = "0,00000"
+        Me.txtFeldLand.BelletraSetDefaultValue = True
+        Me.txtFeldLand.BelletraWinContextMenuEnabled = True
+        '
+        'Label17
+        '
+        Me.Label17.AutoSize = True
+        Me.Label17.Location = New System.Drawing.Point(346, 210)
+        Me.Label17.Name = "Label17"
+        Me.Label17.Size = New System.Drawing.Size(31, 13)
+        Me.Label17.TabIndex = 98
+        Me.Label17.Text = "Land"
+        '
+        'txtFeldStraße
+        '
+        Me.txtFeldStraße.Location = New System.Drawing.Point(384, 181)
+        Me.txtFeldStraße.Name = "txtFeldStraße"
+        Me.txtFeldStraße.Size = New System.Drawing.Size(96, 20)
+        Me.txtFeldStraße.TabIndex = 97
+        Me.txtFeldStraße.BelletraDataBoundProzentBox = False
+        Me.txtFeldStraße.BelletraFormatEnabled = False
+        Me.txtFeldStraße.BelletraFormatString = "#,##0.00"
+        Me.txtFeldStraße.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
+        Me.txtFeldStraße.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtFeldStraße.BelletraOnFocusTextSelected = False
+        Me.txtFeldStraße.BelletraProzentAusgabeAktivieren = False
+        Me.txtFeldStraße.BelletraProzentText = "0,00000"
+        Me.txtFeldStraße.BelletraSetDefaultValue = True
+        Me.txtFeldStraße.BelletraWinContextMenuEnabled = True
+        '
+        'Label16
+        '
+        Me.Label16.AutoSize = True
+        Me.Label16.Location = New System.Drawing.Point(339, 184)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Size = New System.Drawing.Size(38, 13)
+        Me.Label16.TabIndex = 96
+        Me.Label16.Text = "Straße"
+        '
+        'txtFeldName3
+        '
+        Me.txtFeldName3.Location = New System.Drawing.Point(384, 155)
+        Me.txtFeldName3.Name = "txtFeldName3"
+        Me.txtFeldName3.Size = New System.Drawing.Size(96, 20)
+        Me.txtFeldName3.TabIndex = 95
+        Me.txtFeldName3.BelletraDataBoundProzentBox = False
+        Me.txtFeldName3.BelletraFormatEnabled = False
+        Me.txtFeldName3.BelletraFormatString = "#,##0.00"
+        Me.txtFeldName3.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
+        Me.txtFeldName3.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtFeldName3.BelletraOnFocusTextSelected = False
+        Me.txtFeldName3.BelletraProzentAusgabeAktivieren = False
+        Me.txtFeldName3.BelletraProzentText = "0,00000"
+        Me.txtFeldName3.BelletraSetDefaultValue = True
+        Me.txtFeldName3.BelletraWinContextMenuEnabled = True
+        '
+        'Label15
+        '
+        Me.Label15.AutoSize = True
+        Me.Label15.Location = New System.Drawing.Point(336, 158)
+        Me.Label15.Name = "Label15"
+        Me.Label15.Size = New System.Drawing.Size(41, 13)
+        Me.Label15.TabIndex = 94
+        Me.Label15.Text = "Name3"
+        '
+        'txtFeldName2
+        '
+        Me.txtFeldName2.Location = New System.Drawing.Point(384, 129)
+        Me.txtFeldName2.Name = "txtFeldName2"
+        Me.txtFeldName2.Size = New System.Drawing.Size(96, 20)
+        Me.txtFeldName2.TabIndex = 93
+        Me.txtFeldName2.BelletraDataBoundProzentBox = False
+        Me.txtFeldName2.BelletraFormatEnabled = False
+        Me.txtFeldName2.BelletraFormatString = "#,##0.00"
+        Me.txtFeldName2.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
+        Me.txtFeldName2.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtFeldName2.BelletraOnFocusTextSelected = False
+        Me.txtFeldName2.BelletraProzentAusgabeAktivieren = False
+        Me.txtFeldName2.BelletraProzentText = "0,00000"
+        Me.txtFeldName2.BelletraSetDefaultValue = True
+        Me.txtFeldName2.BelletraWinContextMenuEnabled = True
+        '
+        'Label14
+        '
+        Me.Label14.AutoSize = True
+        Me.Label14.Location = New System.Drawing.Point(336, 132)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Size = New System.Drawing.Size(41, 13)
+        Me.Label14.TabIndex = 92
+        Me.Label14.Text = "Name2"
+        '
+        'txtFeldName1
+        '
+        Me.txtFeldName1.Location = New System.Drawing.Point(384, 103)
+        Me.txtFeldName1.Name = "txtFeldName1"
+        Me.txtFeldName1.Size = New System.Drawing.Size(96, 20)
+        Me.txtFeldName1.TabIndex = 91
+        Me.txtFeldName1.BelletraDataBoundProzentBox = False
+        Me.txtFeldName1.BelletraFormatEnabled = False
+        Me.txtFeldName1.BelletraFormatString = "#,##0.00"
+        Me.txtFeldName1.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
+        Me.txtFeldName1.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtFeldName1.BelletraOnFocusTextSelected = False
+        Me.txtFeldName1.BelletraProzentAusgabeAktivieren = False
+        Me.txtFeldName1.BelletraProzentText = "0,00000"
+        Me.txtFeldName1.BelletraSetDefaultValue = True
+        Me.txtFeldName1.BelletraWinContextMenuEnabled = True
+        '
+        'Label13
+        '
+        Me.Label13.AutoSize = True
+        Me.Label13.Location = New System.Drawing.Point(336, 106)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Size = New System.Drawing.Size(41, 13)
+        Me.Label13.TabIndex = 90
+        Me.Label13.Text = "Name1"
+        '
+        'txtFeldAnrede
+        '
+        Me.txtFeldAnrede.Location = New System.Drawing.Point(384, 77)
+        Me.txtFeldAnrede.Name = "txtFeldAnrede"
+        Me.txtFeldAnrede.Size = New System.Drawing.Size(96, 20)
+        Me.txtFeldAnrede.TabIndex = 89
+        Me.txtFeldAnrede.BelletraDataBoundProzentBox = False
+        Me.txtFeldAnrede.BelletraFormatEnabled = False
+        Me.txtFeldAnrede.BelletraFormatString = "#,##0.00"
+        Me.txtFeldAnrede.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
+        Me.txtFeldAnrede.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtFeldAnrede.BelletraOnFocusTextSelected = False
+        Me.txtFeldAnrede.BelletraProzentAusgabeAktivieren = False
+        Me.txtFeldAnrede.BelletraProzentText = "0,00000"
+        Me.txtFeldAnrede.BelletraSetDefaultValue = True
+        Me.txtFeldAnrede.BelletraWinContextMenuEnabled = True
+        '
+        'Label12
+        '
+        Me.Label12.AutoSize = True
+        Me.Label12.Location = New System.Drawing.Point(336, 80)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Size = New System.Drawing.Size(41, 13)
+        Me.Label12.TabIndex = 88
+        Me.Label12.Text = "Anrede"
+        '
+        'txtFeldSuchname
+        '
+        Me.txtFeldSuchname.Location = New System.Drawing.Point(384, 51)
+        Me.txtFeldSuchname.Name = "txtFeldSuchname"
+        Me.txtFeldSuchname.Size = New System.Drawing.Size(96, 20)
+        Me.txtFeldSuchname.TabIndex = 87
+        Me.txtFeldSuchname.BelletraDataBoundProzentBox = False
+        Me.txtFeldSuchname.BelletraFormatEnabled = False
+        Me.txtFeldSuchname.BelletraFormatString = "#,##0.00"
+        Me.txtFeldSuchname.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
+        Me.txtFeldSuchname.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtFeldSuchname.BelletraOnFocusTextSelected = False
+        Me.txtFeldSuchname.BelletraProzentAusgabeAktivieren = False
+        Me.txtFeldSuchname.BelletraProzentText = "0,00000"
+        Me.txtFeldSuchname.BelletraSetDefaultValue = True
+        Me.txtFeldSuchname.BelletraWinContextMenuEnabled = True
+        '
+        'Label11
+        '
+        Me.Label11.AutoSize = True
+        Me.Label11.Location = New System.Drawing.Point(319, 54)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(58, 13)
+        Me.Label11.TabIndex = 86
+        Me.Label11.Text = "Suchname"
+        '
+        'txtFeldNummer
+        '
+        Me.txtFeldNummer.Location = New System.Drawing.Point(384, 25)
+        Me.txtFeldNummer.Name = "txtFeldNummer"
+        Me.txtFeldNummer.Size = New System.Drawing.Size(96, 20)
+        Me.txtFeldNummer.TabIndex = 85
+        Me.txtFeldNummer.BelletraDataBoundProzentBox = False
+        Me.txtFeldNummer.BelletraFormatEnabled = False
+        Me.txtFeldNummer.BelletraFormatString = "#,##0.00"
+        Me.txtFeldNummer.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
+        Me.txtFeldNummer.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtFeldNummer.BelletraOnFocusTextSelected = False
+        Me.txtFeldNummer.BelletraProzentAusgabeAktivieren = False
+        Me.txtFeldNummer.BelletraProzentText = "0,00000"
+        Me.txtFeldNummer.BelletraSetDefaultValue = True
+        Me.txtFeldNummer.BelletraWinContextMenuEnabled = True
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Location = New System.Drawing.Point(331, 28)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(46, 13)
+        Me.Label5.TabIndex = 84
+        Me.Label5.Text = "Nummer"
+        '
+        'chkSpaltenstellenFest
+        '
+        Me.chkSpaltenstellenFest.AutoSize = True
+        Me.chkSpaltenstellenFest.Location = New System.Drawing.Point(160, 155)
+        Me.chkSpaltenstellenFest.Name = "chkSpaltenstellenFest"
+        Me.chkSpaltenstellenFest.Size = New System.Drawing.Size(15, 14)
+        Me.chkSpaltenstellenFest.TabIndex = 49
+        Me.chkSpaltenstellenFest.UseVisualStyleBackColor = True
+        '
+        'Label24
+        '
+        Me.Label24.AutoSize = True
+        Me.Label24.Location = New System.Drawing.Point(61, 155)
+        Me.Label24.Name = "Label24"
+        Me.Label24.Size = New System.Drawing.Size(93, 13)
+        Me.Label24.TabIndex = 48
+        Me.Label24.Text = "Spaltenstellen fest"
+        '
+        'lblDateiPfadVorschau
+        '
+        Me.lblDateiPfadVorschau.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lblDateiPfadVorschau.Location = New System.Drawing.Point(24, 276)
+        Me.lblDateiPfadVorschau.Name = "lblDateiPfadVorschau"
+        Me.lblDateiPfadVorschau.Size = New System.Drawing.Size(581, 24)
+        Me.lblDateiPfadVorschau.TabIndex = 44
+        Me.lblDateiPfadVorschau.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'btnDateiVorschau
+        '
+        Me.btnDateiVorschau.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnDateiVorschau.BackColor = System.Drawing.Color.White
+        Me.btnDateiVorschau.Enabled = False
+        Me.btnDateiVorschau.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.btnDateiVorschau.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(190, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.btnDateiVorschau.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnDateiVorschau.ForeColor = System.Drawing.Color.Black
+        Me.btnDateiVorschau.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnDateiVorschau.Location = New System.Drawing.Point(611, 276)
+        Me.btnDateiVorschau.Name = "btnDateiVorschau"
+        Me.btnDateiVorschau.Size = New System.Drawing.Size(110, 24)
+        Me.btnDateiVorschau.TabIndex = 43
+        Me.btnDateiVorschau.Text = "Datei anzeigen..."
+        Me.btnDateiVorschau.TextColor = System.Drawing.Color.Black
+        Me.ToolTip1.SetToolTip(Me.btnDateiVorschau, "Änderungen am Profil speichern")
+        Me.btnDateiVorschau.UseVisualStyleBackColor = False
+        Me.btnDateiVorschau.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnDateiVorschau.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnDateiVorschau.Belletra_BorderRadius = 0
+        Me.btnDateiVorschau.Belletra_BorderSize = 1
+        Me.btnDateiVorschau.Belletra_UseCustomFlatDesign = False
+        Me.btnDateiVorschau.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnDateiVorschau.BelletraClickOnEnter = False
+        Me.btnDateiVorschau.BelletraImageKey = "Speichern"
+        '
+        'lblGrdVorschauLeer
+        '
+        Me.lblGrdVorschauLeer.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lblGrdVorschauLeer.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblGrdVorschauLeer.Location = New System.Drawing.Point(27, 316)
+        Me.lblGrdVorschauLeer.Name = "lblGrdVorschauLeer"
+        Me.lblGrdVorschauLeer.Size = New System.Drawing.Size(689, 118)
+        Me.lblGrdVorschauLeer.TabIndex = 42
+        Me.lblGrdVorschauLeer.Text = """Neue Datei einlesen"" für die Vorschau! "
+        Me.lblGrdVorschauLeer.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'grdVorschau
+        '
+        Me.grdVorschau.AllowUserToAddRows = False
+        Me.grdVorschau.AllowUserToDeleteRows = False
+        Me.grdVorschau.AllowUserToResizeRows = False
+        Me.grdVorschau.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.grdVorschau.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me.grdVorschau.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.grdVorschau.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.grdVorschau.Location = New System.Drawing.Point(14, 306)
+        Me.grdVorschau.Name = "grdVorschau"
+        Me.grdVorschau.RowHeadersVisible = False
+        Me.grdVorschau.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.grdVorschau.ShowCellToolTips = False
+        Me.grdVorschau.Size = New System.Drawing.Size(707, 139)
+        Me.grdVorschau.TabIndex = 38
+        Me.grdVorschau.BelletraDGVColsNotInvisible = Nothing
+        Me.grdVorschau.BelletraDGVEditColumns = Nothing
+        Me.grdVorschau.BelletraDGVRegistryKey = ""
+        Me.grdVorschau.BelletraDGVSaveOption = BelleTra.Basis.Controls.BelletraDataGridViewSaveOption.kein
+        Me.grdVorschau.BelletraDGVStyle = True
+        '
+        'Label20
+        '
+        Me.Label20.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label20.BackColor = System.Drawing.Color.DarkGray
+        Me.Label20.ForeColor = System.Drawing.SystemColors.AppWorkspace
+        Me.Label20.Location = New System.Drawing.Point(7, 272)
+        Me.Label20.Name = "Label20"
+        Me.Label20.Size = New System.Drawing.Size(724, 1)
+        Me.Label20.TabIndex = 37
+        '
+        'chkErsteZeileAnders
+        '
+        Me.chkErsteZeileAnders.AutoSize = True
+        Me.chkErsteZeileAnders.Location = New System.Drawing.Point(160, 135)
+        Me.chkErsteZeileAnders.Name = "chkErsteZeileAnders"
+        Me.chkErsteZeileAnders.Size = New System.Drawing.Size(15, 14)
+        Me.chkErsteZeileAnders.TabIndex = 36
+        Me.chkErsteZeileAnders.UseVisualStyleBackColor = True
+        '
+        'cmbUmschlusszeichen
+        '
+        Me.cmbUmschlusszeichen.FormattingEnabled = True
+        Me.cmbUmschlusszeichen.Items.AddRange(New Object() {"""", "'"})
+        Me.cmbUmschlusszeichen.Location = New System.Drawing.Point(160, 103)
+        Me.cmbUmschlusszeichen.Name = "cmbUmschlusszeichen"
+        Me.cmbUmschlusszeichen.Size = New System.Drawing.Size(71, 21)
+        Me.cmbUmschlusszeichen.TabIndex = 35
+        '
+        'cmbTrennzeichen
+        '
+        Me.cmbTrennzeichen.FormattingEnabled = True
+        Me.cmbTrennzeichen.Items.AddRange(New Object() {";", ",", "|"})
+        Me.cmbTrennzeichen.Location = New System.Drawing.Point(160, 78)
+        Me.cmbTrennzeichen.Name = "cmbTrennzeichen"
+        Me.cmbTrennzeichen.Size = New System.Drawing.Size(71, 21)
+        Me.cmbTrennzeichen.TabIndex = 34
+        '
+        'txtProfilname
+        '
+        Me.txtProfilname.Location = New System.Drawing.Point(160, 25)
+        Me.txtProfilname.Name = "txtProfilname"
+        Me.txtProfilname.Size = New System.Drawing.Size(151, 20)
+        Me.txtProfilname.TabIndex = 28
+        Me.txtProfilname.BelletraDataBoundProzentBox = False
+        Me.txtProfilname.BelletraFormatEnabled = False
+        Me.txtProfilname.BelletraFormatString = "#,##0.00"
+        Me.txtProfilname.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
+        Me.txtProfilname.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtProfilname.BelletraOnFocusTextSelected = False
+        Me.txtProfilname.BelletraProzentAusgabeAktivieren = False
+        Me.txtProfilname.BelletraProzentText = "0,00000"
+        Me.txtProfilname.BelletraSetDefaultValue = True
+        Me.txtProfilname.BelletraWinContextMenuEnabled = True
+        '
+        'Label10
+        '
+        Me.Label10.AutoSize = True
+        Me.Label10.Location = New System.Drawing.Point(4, 135)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(150, 13)
+        Me.Label10.TabIndex = 4
+        Me.Label10.Text = "Spaltenbeschriftung in 1. Zeile"
+        '
+        'Label9
+        '
+        Me.Label9.AutoSize = True
+        Me.Label9.Location = New System.Drawing.Point(59, 109)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(95, 13)
+        Me.Label9.TabIndex = 3
+        Me.Label9.Text = "Umschlusszeichen"
+        '
+        'Label8
+        '
+        Me.Label8.AutoSize = True
+        Me.Label8.Location = New System.Drawing.Point(82, 83)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(72, 13)
+        Me.Label8.TabIndex = 2
+        Me.Label8.Text = "Trennzeichen"
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(98, 28)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(56, 13)
+        Me.Label4.TabIndex = 0
+        Me.Label4.Text = "Profilname"
+        '
+        'btnNeueDatei
+        '
+        Me.btnNeueDatei.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnNeueDatei.BackColor = System.Drawing.Color.White
+        Me.btnNeueDatei.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.btnNeueDatei.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(190, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.btnNeueDatei.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnNeueDatei.ForeColor = System.Drawing.Color.Black
+        Me.btnNeueDatei.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnNeueDatei.Location = New System.Drawing.Point(465, 543)
+        Me.btnNeueDatei.Name = "btnNeueDatei"
+        Me.btnNeueDatei.Size = New System.Drawing.Size(105, 37)
+        Me.btnNeueDatei.TabIndex = 4
+        Me.btnNeueDatei.Text = "&Neue Datei einlesen"
+        Me.btnNeueDatei.TextColor = System.Drawing.Color.Black
+        Me.btnNeueDatei.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.btnNeueDatei.UseVisualStyleBackColor = False
+        Me.btnNeueDatei.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnNeueDatei.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnNeueDatei.Belletra_BorderRadius = 0
+        Me.btnNeueDatei.Belletra_BorderSize = 1
+        Me.btnNeueDatei.Belletra_UseCustomFlatDesign = False
+        Me.btnNeueDatei.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnNeueDatei.BelletraClickOnEnter = False
+        Me.btnNeueDatei.BelletraImageKey = Nothing
+        '
+        'btnAdressenImportieren
+        '
+        Me.btnAdressenImportieren.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnAdressenImportieren.BackColor = System.Drawing.Color.White
+        Me.btnAdressenImportieren.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.btnAdressenImportieren.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(190, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.btnAdressenImportieren.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnAdressenImportieren.ForeColor = System.Drawing.Color.Black
+        Me.btnAdressenImportieren.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnAdressenImportieren.Location = New System.Drawing.Point(687, 543)
+        Me.btnAdressenImportieren.Name = "btnAdressenImportieren"
+        Me.btnAdressenImportieren.Size = New System.Drawing.Size(105, 37)
+        Me.btnAdressenImportieren.TabIndex = 5
+        Me.btnAdressenImportieren.Text = "Adressen importieren"
+        Me.btnAdressenImportieren.TextColor = System.Drawing.Color.Black
+        Me.btnAdressenImportieren.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.btnAdressenImportieren.UseVisualStyleBackColor = False
+        Me.btnAdressenImportieren.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnAdressenImportieren.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnAdressenImportieren.Belletra_BorderRadius = 0
+        Me.btnAdressenImportieren.Belletra_BorderSize = 1
+        Me.btnAdressenImportieren.Belletra_UseCustomFlatDesign = False
+        Me.btnAdressenImportieren.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnAdressenImportieren.BelletraClickOnEnter = False
+        Me.btnAdressenImportieren.BelletraImageKey = Nothing
+        '
+        'Label7
+        '
+        Me.Label7.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Label7.AutoSize = True
+        Me.Label7.Location = New System.Drawing.Point(56, 553)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(123, 13)
+        Me.Label7.TabIndex = 7
+        Me.Label7.Text = "Adressnummer noch frei."
+        '
+        'Label6
+        '
+        Me.Label6.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Label6.BackColor = System.Drawing.Color.LightGreen
+        Me.Label6.Location = New System.Drawing.Point(17, 554)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(33, 12)
+        Me.Label6.TabIndex = 6
+        '
+        'Label1
+        '
+        Me.Label1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(56, 572)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(161, 13)
+        Me.Label1.TabIndex = 9
+        Me.Label1.Text = "Adressnummer bereits vergeben."
+        '
+        'Label2
+        '
+        Me.Label2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Label2.BackColor = System.Drawing.Color.LightSkyBlue
+        Me.Label2.Location = New System.Drawing.Point(17, 573)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(33, 12)
+        Me.Label2.TabIndex = 8
+        '
+        'Label30
+        '
+        Me.Label30.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Label30.AutoSize = True
+        Me.Label30.Location = New System.Drawing.Point(287, 553)
+        Me.Label30.Name = "Label30"
+        Me.Label30.Size = New System.Drawing.Size(117, 13)
+        Me.Label30.TabIndex = 11
+        Me.Label30.Text = "Adressnummer doppelt."
+        '
+        'Label31
+        '
+        Me.Label31.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Label31.BackColor = System.Drawing.Color.LightCoral
+        Me.Label31.Location = New System.Drawing.Point(248, 554)
+        Me.Label31.Name = "Label31"
+        Me.Label31.Size = New System.Drawing.Size(33, 12)
+        Me.Label31.TabIndex = 10
+        '
+        'btnNummernChecken
+        '
+        Me.btnNummernChecken.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnNummernChecken.BackColor = System.Drawing.Color.White
+        Me.btnNummernChecken.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.btnNummernChecken.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(190, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.btnNummernChecken.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnNummernChecken.ForeColor = System.Drawing.Color.Black
+        Me.btnNummernChecken.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnNummernChecken.Location = New System.Drawing.Point(576, 543)
+        Me.btnNummernChecken.Name = "btnNummernChecken"
+        Me.btnNummernChecken.Size = New System.Drawing.Size(105, 37)
+        Me.btnNummernChecken.TabIndex = 12
+        Me.btnNummernChecken.Text = "Nummern checken"
+        Me.btnNummernChecken.TextColor = System.Drawing.Color.Black
+        Me.btnNummernChecken.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.btnNummernChecken.UseVisualStyleBackColor = False
+        Me.btnNummernChecken.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnNummernChecken.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnNummernChecken.Belletra_BorderRadius = 0
+        Me.btnNummernChecken.Belletra_BorderSize = 1
+        Me.btnNummernChecken.Belletra_UseCustomFlatDesign = False
+        Me.btnNummernChecken.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
+        Me.btnNummernChecken.BelletraClickOnEnter = False
+        Me.btnNummernChecken.BelletraImageKey = Nothing
+        '
+        'AdrImport
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.ClientSize = New System.Drawing.Size(808, 592)
+        Me.Controls.Add(Me.btnNummernChecken)
+        Me.Controls.Add(Me.Label30)
+        Me.Controls.Add(Me.Label31)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.Label6)
+        Me.Controls.Add(Me.btnAdressenImportieren)
+        Me.Controls.Add(Me.btnNeueDatei)
+        Me.Controls.Add(Me.TabControl)
+        Me.MinimumSize = New System.Drawing.Size(660, 521)
+        Me.Name = "AdrImport"
+        Me.Tag = "SpaltenNormal"
+        Me.BelletraFormAutoBackColorEnabled = False
+        Me.BelletraFormBackupLeft = 15
+        Me.BelletraFormBackupTop = -136
+        Me.BelletraFormModul = BelleTra.Basis.FormsCore.BelletraFormModul.Adressen
+        Me.TabControl.ResumeLayout(False)
+        Me.TabImport.ResumeLayout(False)
+        Me.TabImport.PerformLayout()
+        CType(Me.bNavImport, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.bNavImport.ResumeLayout(False)
+        Me.bNavImport.PerformLayout()
+        CType(Me.grdImport, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TabEinstellungen.ResumeLayout(False)
+        Me.TabEinstellungen.PerformLayout()
+        Me.grpProfildetails.ResumeLayout(False)
+        Me.grpProfildetails.PerformLayout()
+        CType(Me.grdProfilStellen, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.bNavProfilStellen, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.bNavProfilStellen.ResumeLayout(False)
+        Me.bNavProfilStellen.PerformLayout()
+        CType(Me.grdVorschau, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.bs, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.bsProfilStellen, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.bsImport, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+End Class

@@ -1,0 +1,113 @@
+Public Class AdrKopieAuswahl
+    Private m_Gruppe As AdrGruppe
+    ''' <summary>
+    ''' Without a group, the dialog works with the customer settings.
+    ''' </summary>
+    Public Sub New()
+        Me.New(AdrGruppe.Kunde)
+    End Sub
+
+    Public Sub New(nGruppe As AdrGruppe)
+        MyBase.New
+
+        ' Dieser Aufruf ist für den Designer erforderlich.
+        InitializeComponent()
+
+        ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
+        m_Gruppe = nGruppe
+    End Sub
+
+    Private Sub AdrKopieAuswahl_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' AuswahlOption stays Nothing until the form has loaded; the caller reads the chosen
+        ' options from it after ShowDialog returns OK.
+        AuswahlOption = New AdrKopieAuswahlOption(m_Gruppe)
+        AuswahlOption.LoadLocalDefaultOptionen()
+        chkKontakte.Checked = AuswahlOption.CopyAdrKontakte
+        chkNotizen.Checked = AuswahlOption.CopyAdrNotizen
+        chkSelektion.Checked = AuswahlOption.CopyAdrSelektion
+        chkInteressen.Checked = AuswahlOption.CopyAdrInteressen
+        chkHyperlinks.Checked = AuswahlOption.CopyAdrHyperlinks
+        chkDokumente.Checked = AuswahlOption.CopyAdrDokumente
+    End Sub
+
+    ''' <summary>
+    ''' Any close other than Kopieren (Abbrechen, the close box, Alt+F4) ends as Cancel, so the
+    ''' caller sees only OK or Cancel.
+    ''' </summary>
+    Private Sub AdrKopieAuswahl_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        If Me.DialogResult <> DialogResult.OK Then
+            Me.DialogResult = DialogResult.Cancel
+        End If
+    End Sub
+
+    Private Sub btnKopieren_Click(sender As Object, e As EventArgs) Handles btnKopieren.Click
+        ' ---- speichern der optionen
+        AuswahlOption.CopyAdrKontakte = chkKontakte.Checked
+        AuswahlOption.CopyAdrNotizen = chkNotizen.Checked
+        AuswahlOption.CopyAdrSelektion = chkSelektion.Checked
+        AuswahlOption.CopyAdrInteressen = chkInteressen.Checked
+        AuswahlOption.CopyAdrHyperlinks = chkHyperlinks.Checked
+        AuswahlOption.CopyAdrDokumente = chkDokumente.Checked
+        ' There is no checkbox for this option, so it is always stored as False on copy, replacing
+        ' the True loaded as default.
+        AuswahlOption.CopyKDAnlagen = False
+        ' Choices are written back only here, so cancelling leaves the stored choices unchanged.
+        AuswahlOption.SaveLocalDefaultOptionen()
+        Me.DialogResult = DialogResult.OK
+        Me.Close()
+    End Sub
+
+    Private Sub btnAbbrechen_Click(sender As Object, e As EventArgs) Handles btnAbbrechen.Click
+        Me.Close()
+    End Sub
+
+    Property AuswahlOption As AdrKopieAuswahlOption
+End Class
+
+''' <summary>
+''' Holds the copy choices for one address group and loads and saves them in that group's registry
+''' section.
+''' </summary>
+Public Class AdrKopieAuswahlOption
+    Property Gruppe As AdrGruppe
+    Property CopyAdrKontakte As Boolean
+    Property CopyAdrNotizen As Boolean
+    Property CopyAdrSelektion As Boolean
+    Property CopyAdrInteressen As Boolean
+    Property CopyAdrHyperlinks As Boolean
+    Property CopyAdrDokumente As Boolean
+    Property CopyKDAnlagen As Boolean
+
+    Private m_RegSection As Basis.Registry.RegistrySection = Basis.Registry.RegistrySection.Adresse
+
+    Public Sub New(nGruppe As AdrGruppe)
+        Gruppe = nGruppe
+        ' Every group other than Kunde is stored under the Konkurrenz section, so customers and
+        ' competitors keep separate choices.
+        If Gruppe = AdrGruppe.Kunde Then
+            m_RegSection = Basis.Registry.RegistrySection.Adresse
+        Else
+            m_RegSection = Basis.Registry.RegistrySection.Konkurrenz
+        End If
+    End Sub
+    Public Sub LoadLocalDefaultOptionen()
+        CopyAdrKontakte = Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrKontakte", True)
+        CopyAdrNotizen = Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrNotizen", True)
+        CopyAdrSelektion = Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrSelektion", True)
+        CopyAdrInteressen = Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrInteressen", True)
+        CopyAdrHyperlinks = Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrHyperlinks", True)
+        CopyAdrDokumente = Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrDokumente", False)
+        CopyKDAnlagen = Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyKDAnlagen", True)
+    End Sub
+
+    Public Sub SaveLocalDefaultOptionen()
+        Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrKontakte", CopyAdrKontakte)
+        Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrNotizen", CopyAdrNotizen)
+        Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrSelektion", CopyAdrSelektion)
+        Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrInteressen", CopyAdrInteressen)
+        Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrHyperlinks", CopyAdrHyperlinks)
+        Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrDokumente", CopyAdrDokumente)
+        Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyKDAnlagen", CopyKDAnlagen)
+    End Sub
+
+End Class

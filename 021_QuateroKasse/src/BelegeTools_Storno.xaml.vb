@@ -1,0 +1,8 @@
+Imports System.Windows
+Imports System.Windows.Controls
+Imports Quatero.Kasse.Daten
+Imports Quatero.Basis.WPF
+
+Partial Public Class BelegeTools_Storno : Inherits UserControl
+
+End Class

@@ -1,0 +1,3 @@
+Partial Public Class Tools_ZahlungsArtAendern
+
+End Class

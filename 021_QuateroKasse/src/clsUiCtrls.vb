@@ -1,0 +1,5 @@
+''' <summary>
+''' Empty class with no members or behaviour of its own.
+''' </summary>
+Public Class clsUiCtrls
+End Class

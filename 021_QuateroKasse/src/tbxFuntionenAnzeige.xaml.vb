@@ -1,0 +1,2 @@
+Partial Public Class tbxFuntionenAnzeige
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class clsPositionCollection
+    Inherits clsBaseAuftragPositionCollection
+
+End Class

@@ -1,0 +1,619 @@
+Namespace tblAuftrag_Pos_RALDERELPos_GutschriftenTableAdapters
+    
+    '''<summary>
+    '''Represents the connection and commands used to retrieve and save data.
+    '''</summary>
+    <Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     Global.System.ComponentModel.ToolboxItem(true),  _
+     Global.System.ComponentModel.DataObjectAttribute(true),  _
+     Global.System.ComponentModel.DesignerAttribute("Microsoft.VSDesigner.DataSource.Design.TableAdapterDesigner, Microsoft.VSDesigner"& _ 
+        ", Version=10.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+    Public Class Auftrag_Pos_RALDERELPos_GutschriftenTableAdapter
+        Inherits Global.System.ComponentModel.Component
+        
+        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
+        
+        Private _connection As Global.System.Data.SqlClient.SqlConnection
+        
+        Private _transaction As Global.System.Data.SqlClient.SqlTransaction
+        
+        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        
+        Private _clearBeforeFill As Boolean
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.ClearBeforeFill = true
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
+            Get
+                If (Me._adapter Is Nothing) Then
+                    Me.InitAdapter
+                End If
+                Return Me._adapter
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
+            Get
+                If (Me._connection Is Nothing) Then
+                    Me.InitConnection
+                End If
+                Return Me._connection
+            End Get
+            Set
+                Me._connection = value
+                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
+                    Me.Adapter.InsertCommand.Connection = value
+                End If
+                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
+                    Me.Adapter.DeleteCommand.Connection = value
+                End If
+                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
+                    Me.Adapter.UpdateCommand.Connection = value
+                End If
+                Dim i As Integer = 0
+                Do While (i < Me.CommandCollection.Length)
+                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
+                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
+                    End If
+                    i = (i + 1)
+                Loop
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Property Transaction() As Global.System.Data.SqlClient.SqlTransaction
+            Get
+                Return Me._transaction
+            End Get
+            Set
+                Me._transaction = value
+                Dim i As Integer = 0
+                Do While (i < Me.CommandCollection.Length)
+                    Me.CommandCollection(i).Transaction = Me._transaction
+                    i = (i + 1)
+                Loop
+                If ((Not (Me.Adapter) Is Nothing)  _
+                            AndAlso (Not (Me.Adapter.DeleteCommand) Is Nothing)) Then
+                    Me.Adapter.DeleteCommand.Transaction = Me._transaction
+                End If
+                If ((Not (Me.Adapter) Is Nothing)  _
+                            AndAlso (Not (Me.Adapter.InsertCommand) Is Nothing)) Then
+                    Me.Adapter.InsertCommand.Transaction = Me._transaction
+                End If
+                If ((Not (Me.Adapter) Is Nothing)  _
+                            AndAlso (Not (Me.Adapter.UpdateCommand) Is Nothing)) Then
+                    Me.Adapter.UpdateCommand.Transaction = Me._transaction
+                End If
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
+            Get
+                If (Me._commandCollection Is Nothing) Then
+                    Me.InitCommandCollection
+                End If
+                Return Me._commandCollection
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ClearBeforeFill() As Boolean
+            Get
+                Return Me._clearBeforeFill
+            End Get
+            Set
+                Me._clearBeforeFill = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitAdapter()
+            Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
+            Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
+            tableMapping.SourceTable = "Table"
+            tableMapping.DataSetTable = "Auftrag_Pos_RALDERELPos_Gutschriften"
+            tableMapping.ColumnMappings.Add("AuftragNr", "AuftragNr")
+            tableMapping.ColumnMappings.Add("GutschriftNummer", "GutschriftNummer")
+            tableMapping.ColumnMappings.Add("LfdZaehler", "LfdZaehler")
+            tableMapping.ColumnMappings.Add("LfdNummer", "LfdNummer")
+            tableMapping.ColumnMappings.Add("KapitelTeilID", "KapitelTeilID")
+            tableMapping.ColumnMappings.Add("BaugruppeTeilID", "BaugruppeTeilID")
+            tableMapping.ColumnMappings.Add("BauelementTeilID", "BauelementTeilID")
+            tableMapping.ColumnMappings.Add("LeistungID", "LeistungID")
+            tableMapping.ColumnMappings.Add("Ausführung", "Ausführung")
+            tableMapping.ColumnMappings.Add("Zyklus", "Zyklus")
+            tableMapping.ColumnMappings.Add("LohnminutenAbsolut", "LohnminutenAbsolut")
+            tableMapping.ColumnMappings.Add("Lohnminuten", "Lohnminuten")
+            tableMapping.ColumnMappings.Add("FaktorGrundLohnminuten", "FaktorGrundLohnminuten")
+            tableMapping.ColumnMappings.Add("Grundlohnminuten", "Grundlohnminuten")
+            tableMapping.ColumnMappings.Add("ErgebnisLohnminuten", "ErgebnisLohnminuten")
+            Me._adapter.TableMappings.Add(tableMapping)
+            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
+            Me._adapter.DeleteCommand.Connection = Me.Connection
+            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [dbo].[Auftrag_Pos_RALDERELPos_Gutschriften] WHERE (([AuftragNr] = @Origi"& _ 
+                "nal_AuftragNr) AND ([GutschriftNummer] = @Original_GutschriftNummer) AND ([LfdZa"& _ 
+                "ehler] = @Original_LfdZaehler) AND ([LfdNummer] = @Original_LfdNummer) AND ([Kapi"& _ 
+                "telTeilID] = @Original_KapitelTeilID) AND ([BaugruppeTeilID] = @Original_Baugrupp"& _ 
+                "eTeilID) AND ([BauelementTeilID] = @Original_BauelementTeilID) AND ([LeistungID] "& _ 
+                "= @Original_LeistungID) AND ((@IsNull_Ausführung = 1 AND [Ausführung] IS NULL) OR"& _ 
+                " ([Ausführung] = @Original_Ausführung)) AND ((@IsNull_Zyklus = 1 AND [Zyklus] IS "& _ 
+                "NULL) OR ([Zyklus] = @Original_Zyklus)) AND ([LohnminutenAbsolut] = @Original_Loh"& _ 
+                "nminutenAbsolut) AND ((@IsNull_Lohnminuten = 1 AND [Lohnminuten] IS NULL) OR ([Lo"& _ 
+                "hnminuten] = @Original_Lohnminuten)) AND ([FaktorGrundLohnminuten] = @Original_Fa"& _ 
+                "ktorGrundLohnminuten) AND ([Grundlohnminuten] = @Original_Grundlohnminuten) AND ("& _ 
+                "[ErgebnisLohnminuten] = @Original_ErgebnisLohnminuten))"
+            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_AuftragNr", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "AuftragNr", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_GutschriftNummer", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "GutschriftNummer", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_LfdZaehler", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LfdZaehler", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_LfdNummer", Global.System.Data.SqlDbType.SmallInt, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LfdNummer", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_KapitelTeilID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "KapitelTeilID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_BaugruppeTeilID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "BaugruppeTeilID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_BauelementTeilID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "BauelementTeilID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_LeistungID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LeistungID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Ausführung", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Ausführung", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Ausführung", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Ausführung", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Zyklus", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Zyklus", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Zyklus", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Zyklus", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_LohnminutenAbsolut", Global.System.Data.SqlDbType.Bit, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LohnminutenAbsolut", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Lohnminuten", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Lohnminuten", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Lohnminuten", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Lohnminuten", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_FaktorGrundLohnminuten", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FaktorGrundLohnminuten", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Grundlohnminuten", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Grundlohnminuten", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_ErgebnisLohnminuten", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ErgebnisLohnminuten", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
+            Me._adapter.InsertCommand.Connection = Me.Connection
+            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[Auftrag_Pos_RALDERELPos_Gutschriften] ([AuftragNr], [GutschriftNum"& _ 
+                "mer], [LfdZaehler], [LfdNummer], [KapitelTeilID], [BaugruppeTeilID], [BauelementT"& _ 
+                "eilID], [LeistungID], [Ausführung], [Zyklus], [LohnminutenAbsolut], [Lohnminuten]"& _ 
+                ", [FaktorGrundLohnminuten], [Grundlohnminuten], [ErgebnisLohnminuten]) VALUES (@"& _ 
+                "AuftragNr, @GutschriftNummer, @LfdZaehler, @LfdNummer, @KapitelTeilID, @Baugrupp"& _ 
+                "eTeilID, @BauelementTeilID, @LeistungID, @Ausführung, @Zyklus, @LohnminutenAbsol"& _ 
+                "ut, @Lohnminuten, @FaktorGrundLohnminuten, @Grundlohnminuten, @ErgebnisLohnminut"& _ 
+                "en);"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"SELECT AuftragNr, GutschriftNummer, LfdZa"& _ 
+                "ehler, LfdNummer, KapitelTeilID, BaugruppeTeilID, BauelementTeilID, LeistungID, A"& _ 
+                "usführung, Zyklus, LohnminutenAbsolut, Lohnminuten, FaktorGrundLohnminuten, Grund"& _ 
+                "lohnminuten, ErgebnisLohnminuten FROM Auftrag_Pos_RALDERELPos_Gutschriften WHERE (Au"& _ 
+                "ftragNr = @AuftragNr) AND (GutschriftNummer = @GutschriftNummer) AND (LfdNummer ="& _ 
+                " @LfdNummer) AND (LfdZaehler = @LfdZaehler)"
+            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AuftragNr", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "AuftragNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@GutschriftNummer", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "GutschriftNummer", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LfdZaehler", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LfdZaehler", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LfdNummer", Global.System.Data.SqlDbType.SmallInt, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LfdNummer", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@KapitelTeilID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "KapitelTeilID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BaugruppeTeilID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "BaugruppeTeilID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BauelementTeilID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "BauelementTeilID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LeistungID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LeistungID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Ausführung", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Ausführung", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Zyklus", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Zyklus", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LohnminutenAbsolut", Global.System.Data.SqlDbType.Bit, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LohnminutenAbsolut", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Lohnminuten", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Lohnminuten", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FaktorGrundLohnminuten", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FaktorGrundLohnminuten", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Grundlohnminuten", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Grundlohnminuten", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ErgebnisLohnminuten", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ErgebnisLohnminuten", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
+            Me._adapter.UpdateCommand.Connection = Me.Connection
+            Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[Auftrag_Pos_RALDERELPos_Gutschriften] SET [AuftragNr] = @AuftragNr, [G"& _ 
+                "utschriftNummer] = @GutschriftNummer, [LfdZaehler] = @LfdZaehler, [LfdNummer] = "& _ 
+                "@LfdNummer, [KapitelTeilID] = @KapitelTeilID, [BaugruppeTeilID] = @BaugruppeTeilI"& _ 
+                "D, [BauelementTeilID] = @BauelementTeilID, [LeistungID] = @LeistungID, [Ausführun"& _ 
+                "g] = @Ausführung, [Zyklus] = @Zyklus, [LohnminutenAbsolut] = @LohnminutenAbsolut"& _ 
+                ", [Lohnminuten] = @Lohnminuten, [FaktorGrundLohnminuten] = @FaktorGrundLohnminut"& _ 
+                "en, [Grundlohnminuten] = @Grundlohnminuten, [ErgebnisLohnminuten] = @ErgebnisLohn"& _ 
+                "minuten WHERE (([AuftragNr] = @Original_AuftragNr) AND ([GutschriftNummer] = @Ori"& _ 
+                "ginal_GutschriftNummer) AND ([LfdZaehler] = @Original_LfdZaehler) AND ([LfdNummer"& _ 
+                "] = @Original_LfdNummer) AND ([KapitelTeilID] = @Original_KapitelTeilID) AND ([Ba"& _ 
+                "ugruppeTeilID] = @Original_BaugruppeTeilID) AND ([BauelementTeilID] = @Original_B"& _ 
+                "auelementTeilID) AND ([LeistungID] = @Original_LeistungID) AND ((@IsNull_Ausführu"& _ 
+                "ng = 1 AND [Ausführung] IS NULL) OR ([Ausführung] = @Original_Ausführung)) AND ("& _ 
+                "(@IsNull_Zyklus = 1 AND [Zyklus] IS NULL) OR ([Zyklus] = @Original_Zyklus)) AND ("& _ 
+                "[LohnminutenAbsolut] = @Original_LohnminutenAbsolut) AND ((@IsNull_Lohnminuten = "& _ 
+                "1 AND [Lohnminuten] IS NULL) OR ([Lohnminuten] = @Original_Lohnminuten)) AND ([Fa"& _ 
+                "ktorGrundLohnminuten] = @Original_FaktorGrundLohnminuten) AND ([Grundlohnminuten]"& _ 
+                " = @Original_Grundlohnminuten) AND ([ErgebnisLohnminuten] = @Original_ErgebnisLoh"& _ 
+                "nminuten));"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"SELECT AuftragNr, GutschriftNummer, LfdZa"& _ 
+                "ehler, LfdNummer, KapitelTeilID, BaugruppeTeilID, BauelementTeilID, LeistungID, A"& _ 
+                "usführung, Zyklus, LohnminutenAbsolut, Lohnminuten, FaktorGrundLohnminuten, Grund"& _ 
+                "lohnminuten, ErgebnisLohnminuten FROM Auftrag_Pos_RALDERELPos_Gutschriften WHERE (Au"& _ 
+                "ftragNr = @AuftragNr) AND (GutschriftNummer = @GutschriftNummer) AND (LfdNummer ="& _ 
+                " @LfdNummer) AND (LfdZaehler = @LfdZaehler)"
+            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AuftragNr", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "AuftragNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@GutschriftNummer", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "GutschriftNummer", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LfdZaehler", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LfdZaehler", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LfdNummer", Global.System.Data.SqlDbType.SmallInt, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LfdNummer", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@KapitelTeilID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "KapitelTeilID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BaugruppeTeilID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "BaugruppeTeilID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BauelementTeilID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "BauelementTeilID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LeistungID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LeistungID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Ausführung", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Ausführung", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Zyklus", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Zyklus", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LohnminutenAbsolut", Global.System.Data.SqlDbType.Bit, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LohnminutenAbsolut", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Lohnminuten", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Lohnminuten", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FaktorGrundLohnminuten", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FaktorGrundLohnminuten", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Grundlohnminuten", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Grundlohnminuten", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ErgebnisLohnminuten", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ErgebnisLohnminuten", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_AuftragNr", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "AuftragNr", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_GutschriftNummer", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "GutschriftNummer", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_LfdZaehler", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LfdZaehler", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_LfdNummer", Global.System.Data.SqlDbType.SmallInt, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LfdNummer", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_KapitelTeilID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "KapitelTeilID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_BaugruppeTeilID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "BaugruppeTeilID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_BauelementTeilID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "BauelementTeilID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_LeistungID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LeistungID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Ausführung", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Ausführung", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Ausführung", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Ausführung", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Zyklus", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Zyklus", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Zyklus", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Zyklus", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_LohnminutenAbsolut", Global.System.Data.SqlDbType.Bit, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LohnminutenAbsolut", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Lohnminuten", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Lohnminuten", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Lohnminuten", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Lohnminuten", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_FaktorGrundLohnminuten", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FaktorGrundLohnminuten", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Grundlohnminuten", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Grundlohnminuten", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_ErgebnisLohnminuten", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ErgebnisLohnminuten", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitConnection()
+            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
+            Me._connection.ConnectionString = My.MySettings.Default.DBConnect
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitCommandCollection()
+            Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(1) {}
+            Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
+            Me._commandCollection(0).Connection = Me.Connection
+            Me._commandCollection(0).CommandText = "SELECT AuftragNr, GutschriftNummer, LfdZaehler, LfdNummer, KapitelTeilID, Baugrup"& _ 
+                "peTeilID, BauelementTeilID, LeistungID, Ausführung, Zyklus, LohnminutenAbsolut, L"& _ 
+                "ohnminuten, FaktorGrundLohnminuten, Grundlohnminuten, ErgebnisLohnminuten FROM d"& _ 
+                "bo.Auftrag_Pos_RALDERELPos_Gutschriften"
+            Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(1) = New Global.System.Data.SqlClient.SqlCommand()
+            Me._commandCollection(1).Connection = Me.Connection
+            Me._commandCollection(1).CommandText = "SELECT AuftragNr, GutschriftNummer, LfdZaehler, LfdNummer, KapitelTeilID, Baugrup"& _ 
+                "peTeilID, BauelementTeilID, LeistungID, Ausführung, Zyklus, LohnminutenAbsolut, L"& _ 
+                "ohnminuten, FaktorGrundLohnminuten, Grundlohnminuten, ErgebnisLohnminuten FROM d"& _ 
+                "bo.Auftrag_Pos_RALDERELPos_Gutschriften WHERE AuftragNr=@AuftragNr AND GutschriftNum"& _ 
+                "mer=@GutschriftNr"
+            Me._commandCollection(1).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(1).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AuftragNr", Global.System.Data.SqlDbType.VarChar, 10, Global.System.Data.ParameterDirection.Input, 0, 0, "AuftragNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(1).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@GutschriftNr", Global.System.Data.SqlDbType.VarChar, 10, Global.System.Data.ParameterDirection.Input, 0, 0, "GutschriftNummer", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
+        Public Overloads Overridable Function Fill(ByVal dataTable As tblAuftrag_Pos_RALDERELPos_Gutschriften.Auftrag_Pos_RALDERELPos_GutschriftenDataTable) As Integer
+            Me.Adapter.SelectCommand = Me.CommandCollection(0)
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
+            Return returnValue
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
+        Public Overloads Overridable Function GetData() As tblAuftrag_Pos_RALDERELPos_Gutschriften.Auftrag_Pos_RALDERELPos_GutschriftenDataTable
+            Me.Adapter.SelectCommand = Me.CommandCollection(0)
+            Dim dataTable As tblAuftrag_Pos_RALDERELPos_Gutschriften.Auftrag_Pos_RALDERELPos_GutschriftenDataTable = New tblAuftrag_Pos_RALDERELPos_Gutschriften.Auftrag_Pos_RALDERELPos_GutschriftenDataTable()
+            Me.Adapter.Fill(dataTable)
+            Return dataTable
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, false)>  _
+        Public Overloads Overridable Function FillByAuftragNr_GutschriftNr(ByVal dataTable As tblAuftrag_Pos_RALDERELPos_Gutschriften.Auftrag_Pos_RALDERELPos_GutschriftenDataTable, ByVal AuftragNr As String, ByVal GutschriftNr As String) As Integer
+            Me.Adapter.SelectCommand = Me.CommandCollection(1)
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            If (GutschriftNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("GutschriftNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(1).Value = CType(GutschriftNr,String)
+            End If
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
+            Return returnValue
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
+        Public Overloads Overridable Function GetDataByAuftragNr_GutschriftNr(ByVal AuftragNr As String, ByVal GutschriftNr As String) As tblAuftrag_Pos_RALDERELPos_Gutschriften.Auftrag_Pos_RALDERELPos_GutschriftenDataTable
+            Me.Adapter.SelectCommand = Me.CommandCollection(1)
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            If (GutschriftNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("GutschriftNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(1).Value = CType(GutschriftNr,String)
+            End If
+            Dim dataTable As tblAuftrag_Pos_RALDERELPos_Gutschriften.Auftrag_Pos_RALDERELPos_GutschriftenDataTable = New tblAuftrag_Pos_RALDERELPos_Gutschriften.Auftrag_Pos_RALDERELPos_GutschriftenDataTable()
+            Me.Adapter.Fill(dataTable)
+            Return dataTable
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+        Public Overloads Overridable Function Update(ByVal dataTable As tblAuftrag_Pos_RALDERELPos_Gutschriften.Auftrag_Pos_RALDERELPos_GutschriftenDataTable) As Integer
+            Return Me.Adapter.Update(dataTable)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+        Public Overloads Overridable Function Update(ByVal dataSet As tblAuftrag_Pos_RALDERELPos_Gutschriften) As Integer
+            Return Me.Adapter.Update(dataSet, "Auftrag_Pos_RALDERELPos_Gutschriften")
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+        Public Overloads Overridable Function Update(ByVal dataRow As Global.System.Data.DataRow) As Integer
+            Return Me.Adapter.Update(New Global.System.Data.DataRow() {dataRow})
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+        Public Overloads Overridable Function Update(ByVal dataRows() As Global.System.Data.DataRow) As Integer
+            Return Me.Adapter.Update(dataRows)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Delete, true)>  _
+        Public Overloads Overridable Function Delete(ByVal Original_AuftragNr As String, ByVal Original_GutschriftNummer As String, ByVal Original_LfdZaehler As Integer, ByVal Original_LfdNummer As Short, ByVal Original_KapitelTeilID As Integer, ByVal Original_BaugruppeTeilID As Integer, ByVal Original_BauelementTeilID As Integer, ByVal Original_LeistungID As Integer, ByVal Original_Ausführung As String, ByVal Original_Zyklus As Global.System.Nullable(Of Integer), ByVal Original_LohnminutenAbsolut As Boolean, ByVal Original_Lohnminuten As Global.System.Nullable(Of Double), ByVal Original_FaktorGrundLohnminuten As Double, ByVal Original_Grundlohnminuten As Double, ByVal Original_ErgebnisLohnminuten As Double) As Integer
+            If (Original_AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("Original_AuftragNr")
+            Else
+                Me.Adapter.DeleteCommand.Parameters(0).Value = CType(Original_AuftragNr,String)
+            End If
+            If (Original_GutschriftNummer Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("Original_GutschriftNummer")
+            Else
+                Me.Adapter.DeleteCommand.Parameters(1).Value = CType(Original_GutschriftNummer,String)
+            End If
+            Me.Adapter.DeleteCommand.Parameters(2).Value = CType(Original_LfdZaehler,Integer)
+            Me.Adapter.DeleteCommand.Parameters(3).Value = CType(Original_LfdNummer,Short)
+            Me.Adapter.DeleteCommand.Parameters(4).Value = CType(Original_KapitelTeilID,Integer)
+            Me.Adapter.DeleteCommand.Parameters(5).Value = CType(Original_BaugruppeTeilID,Integer)
+            Me.Adapter.DeleteCommand.Parameters(6).Value = CType(Original_BauelementTeilID,Integer)
+            Me.Adapter.DeleteCommand.Parameters(7).Value = CType(Original_LeistungID,Integer)
+            If (Original_Ausführung Is Nothing) Then
+                Me.Adapter.DeleteCommand.Parameters(8).Value = CType(1,Object)
+                Me.Adapter.DeleteCommand.Parameters(9).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.DeleteCommand.Parameters(8).Value = CType(0,Object)
+                Me.Adapter.DeleteCommand.Parameters(9).Value = CType(Original_Ausführung,String)
+            End If
+            If (Original_Zyklus.HasValue = true) Then
+                Me.Adapter.DeleteCommand.Parameters(10).Value = CType(0,Object)
+                Me.Adapter.DeleteCommand.Parameters(11).Value = CType(Original_Zyklus.Value,Integer)
+            Else
+                Me.Adapter.DeleteCommand.Parameters(10).Value = CType(1,Object)
+                Me.Adapter.DeleteCommand.Parameters(11).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.DeleteCommand.Parameters(12).Value = CType(Original_LohnminutenAbsolut,Boolean)
+            If (Original_Lohnminuten.HasValue = true) Then
+                Me.Adapter.DeleteCommand.Parameters(13).Value = CType(0,Object)
+                Me.Adapter.DeleteCommand.Parameters(14).Value = CType(Original_Lohnminuten.Value,Double)
+            Else
+                Me.Adapter.DeleteCommand.Parameters(13).Value = CType(1,Object)
+                Me.Adapter.DeleteCommand.Parameters(14).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.DeleteCommand.Parameters(15).Value = CType(Original_FaktorGrundLohnminuten,Double)
+            Me.Adapter.DeleteCommand.Parameters(16).Value = CType(Original_Grundlohnminuten,Double)
+            Me.Adapter.DeleteCommand.Parameters(17).Value = CType(Original_ErgebnisLohnminuten,Double)
+            Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.DeleteCommand.Connection.State
+            If ((Me.Adapter.DeleteCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                        <> Global.System.Data.ConnectionState.Open) Then
+                Me.Adapter.DeleteCommand.Connection.Open
+            End If
+            Try 
+                Dim returnValue As Integer = Me.Adapter.DeleteCommand.ExecuteNonQuery
+                Return returnValue
+            Finally
+                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                    Me.Adapter.DeleteCommand.Connection.Close
+                End If
+            End Try
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Insert, true)>  _
+        Public Overloads Overridable Function Insert(ByVal AuftragNr As String, ByVal GutschriftNummer As String, ByVal LfdZaehler As Integer, ByVal LfdNummer As Short, ByVal KapitelTeilID As Integer, ByVal BaugruppeTeilID As Integer, ByVal BauelementTeilID As Integer, ByVal LeistungID As Integer, ByVal Ausführung As String, ByVal Zyklus As Global.System.Nullable(Of Integer), ByVal LohnminutenAbsolut As Boolean, ByVal Lohnminuten As Global.System.Nullable(Of Double), ByVal FaktorGrundLohnminuten As Double, ByVal Grundlohnminuten As Double, ByVal ErgebnisLohnminuten As Double) As Integer
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.InsertCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            If (GutschriftNummer Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("GutschriftNummer")
+            Else
+                Me.Adapter.InsertCommand.Parameters(1).Value = CType(GutschriftNummer,String)
+            End If
+            Me.Adapter.InsertCommand.Parameters(2).Value = CType(LfdZaehler,Integer)
+            Me.Adapter.InsertCommand.Parameters(3).Value = CType(LfdNummer,Short)
+            Me.Adapter.InsertCommand.Parameters(4).Value = CType(KapitelTeilID,Integer)
+            Me.Adapter.InsertCommand.Parameters(5).Value = CType(BaugruppeTeilID,Integer)
+            Me.Adapter.InsertCommand.Parameters(6).Value = CType(BauelementTeilID,Integer)
+            Me.Adapter.InsertCommand.Parameters(7).Value = CType(LeistungID,Integer)
+            If (Ausführung Is Nothing) Then
+                Me.Adapter.InsertCommand.Parameters(8).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.InsertCommand.Parameters(8).Value = CType(Ausführung,String)
+            End If
+            If (Zyklus.HasValue = true) Then
+                Me.Adapter.InsertCommand.Parameters(9).Value = CType(Zyklus.Value,Integer)
+            Else
+                Me.Adapter.InsertCommand.Parameters(9).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.InsertCommand.Parameters(10).Value = CType(LohnminutenAbsolut,Boolean)
+            If (Lohnminuten.HasValue = true) Then
+                Me.Adapter.InsertCommand.Parameters(11).Value = CType(Lohnminuten.Value,Double)
+            Else
+                Me.Adapter.InsertCommand.Parameters(11).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.InsertCommand.Parameters(12).Value = CType(FaktorGrundLohnminuten,Double)
+            Me.Adapter.InsertCommand.Parameters(13).Value = CType(Grundlohnminuten,Double)
+            Me.Adapter.InsertCommand.Parameters(14).Value = CType(ErgebnisLohnminuten,Double)
+            Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.InsertCommand.Connection.State
+            If ((Me.Adapter.InsertCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                        <> Global.System.Data.ConnectionState.Open) Then
+                Me.Adapter.InsertCommand.Connection.Open
+            End If
+            Try 
+                Dim returnValue As Integer = Me.Adapter.InsertCommand.ExecuteNonQuery
+                Return returnValue
+            Finally
+                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                    Me.Adapter.InsertCommand.Connection.Close
+                End If
+            End Try
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
+        Public Overloads Overridable Function Update(ByVal AuftragNr As String, ByVal GutschriftNummer As String, ByVal LfdZaehler As Integer, ByVal LfdNummer As Short, ByVal KapitelTeilID As Integer, ByVal BaugruppeTeilID As Integer, ByVal BauelementTeilID As Integer, ByVal LeistungID As Integer, ByVal Ausführung As String, ByVal Zyklus As Global.System.Nullable(Of Integer), ByVal LohnminutenAbsolut As Boolean, ByVal Lohnminuten As Global.System.Nullable(Of Double), ByVal FaktorGrundLohnminuten As Double, ByVal Grundlohnminuten As Double, ByVal ErgebnisLohnminuten As Double, ByVal Original_AuftragNr As String, ByVal Original_GutschriftNummer As String, ByVal Original_LfdZaehler As Integer, ByVal Original_LfdNummer As Short, ByVal Original_KapitelTeilID As Integer, ByVal Original_BaugruppeTeilID As Integer, ByVal Original_BauelementTeilID As Integer, ByVal Original_LeistungID As Integer, ByVal Original_Ausführung As String, ByVal Original_Zyklus As Global.System.Nullable(Of Integer), ByVal Original_LohnminutenAbsolut As Boolean, ByVal Original_Lohnminuten As Global.System.Nullable(Of Double), ByVal Original_FaktorGrundLohnminuten As Double, ByVal Original_Grundlohnminuten As Double, ByVal Original_ErgebnisLohnminuten As Double) As Integer
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.UpdateCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            If (GutschriftNummer Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("GutschriftNummer")
+            Else
+                Me.Adapter.UpdateCommand.Parameters(1).Value = CType(GutschriftNummer,String)
+            End If
+            Me.Adapter.UpdateCommand.Parameters(2).Value = CType(LfdZaehler,Integer)
+            Me.Adapter.UpdateCommand.Parameters(3).Value = CType(LfdNummer,Short)
+            Me.Adapter.UpdateCommand.Parameters(4).Value = CType(KapitelTeilID,Integer)
+            Me.Adapter.UpdateCommand.Parameters(5).Value = CType(BaugruppeTeilID,Integer)
+            Me.Adapter.UpdateCommand.Parameters(6).Value = CType(BauelementTeilID,Integer)
+            Me.Adapter.UpdateCommand.Parameters(7).Value = CType(LeistungID,Integer)
+            If (Ausführung Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(8).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(8).Value = CType(Ausführung,String)
+            End If
+            If (Zyklus.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(9).Value = CType(Zyklus.Value,Integer)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(9).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(10).Value = CType(LohnminutenAbsolut,Boolean)
+            If (Lohnminuten.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(11).Value = CType(Lohnminuten.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(11).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(12).Value = CType(FaktorGrundLohnminuten,Double)
+            Me.Adapter.UpdateCommand.Parameters(13).Value = CType(Grundlohnminuten,Double)
+            Me.Adapter.UpdateCommand.Parameters(14).Value = CType(ErgebnisLohnminuten,Double)
+            If (Original_AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("Original_AuftragNr")
+            Else
+                Me.Adapter.UpdateCommand.Parameters(15).Value = CType(Original_AuftragNr,String)
+            End If
+            If (Original_GutschriftNummer Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("Original_GutschriftNummer")
+            Else
+                Me.Adapter.UpdateCommand.Parameters(16).Value = CType(Original_GutschriftNummer,String)
+            End If
+            Me.Adapter.UpdateCommand.Parameters(17).Value = CType(Original_LfdZaehler,Integer)
+            Me.Adapter.UpdateCommand.Parameters(18).Value = CType(Original_LfdNummer,Short)
+            Me.Adapter.UpdateCommand.Parameters(19).Value = CType(Original_KapitelTeilID,Integer)
+            Me.Adapter.UpdateCommand.Parameters(20).Value = CType(Original_BaugruppeTeilID,Integer)
+            Me.Adapter.UpdateCommand.Parameters(21).Value = CType(Original_BauelementTeilID,Integer)
+            Me.Adapter.UpdateCommand.Parameters(22).Value = CType(Original_LeistungID,Integer)
+            If (Original_Ausführung Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(23).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(24).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(23).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(24).Value = CType(Original_Ausführung,String)
+            End If
+            If (Original_Zyklus.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(25).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(26).Value = CType(Original_Zyklus.Value,Integer)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(25).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(26).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(27).Value = CType(Original_LohnminutenAbsolut,Boolean)
+            If (Original_Lohnminuten.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(28).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(29).Value = CType(Original_Lohnminuten.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(28).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(29).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(30).Value = CType(Original_FaktorGrundLohnminuten,Double)
+            Me.Adapter.UpdateCommand.Parameters(31).Value = CType(Original_Grundlohnminuten,Double)
+            Me.Adapter.UpdateCommand.Parameters(32).Value = CType(Original_ErgebnisLohnminuten,Double)
+            Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.UpdateCommand.Connection.State
+            If ((Me.Adapter.UpdateCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                        <> Global.System.Data.ConnectionState.Open) Then
+                Me.Adapter.UpdateCommand.Connection.Open
+            End If
+            Try 
+                Dim returnValue As Integer = Me.Adapter.UpdateCommand.ExecuteNonQuery
+                Return returnValue
+            Finally
+                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                    Me.Adapter.UpdateCommand.Connection.Close
+                End If
+            End Try
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
+        Public Overloads Overridable Function Update(ByVal KapitelTeilID As Integer, ByVal BaugruppeTeilID As Integer, ByVal BauelementTeilID As Integer, ByVal LeistungID As Integer, ByVal Ausführung As String, ByVal Zyklus As Global.System.Nullable(Of Integer), ByVal LohnminutenAbsolut As Boolean, ByVal Lohnminuten As Global.System.Nullable(Of Double), ByVal FaktorGrundLohnminuten As Double, ByVal Grundlohnminuten As Double, ByVal ErgebnisLohnminuten As Double, ByVal Original_AuftragNr As String, ByVal Original_GutschriftNummer As String, ByVal Original_LfdZaehler As Integer, ByVal Original_LfdNummer As Short, ByVal Original_KapitelTeilID As Integer, ByVal Original_BaugruppeTeilID As Integer, ByVal Original_BauelementTeilID As Integer, ByVal Original_LeistungID As Integer, ByVal Original_Ausführung As String, ByVal Original_Zyklus As Global.System.Nullable(Of Integer), ByVal Original_LohnminutenAbsolut As Boolean, ByVal Original_Lohnminuten As Global.System.Nullable(Of Double), ByVal Original_FaktorGrundLohnminuten As Double, ByVal Original_Grundlohnminuten As Double, ByVal Original_ErgebnisLohnminuten As Double) As Integer
+            Return Me.Update(Original_AuftragNr, Original_GutschriftNummer, Original_LfdZaehler, Original_LfdNummer, KapitelTeilID, BaugruppeTeilID, BauelementTeilID, LeistungID, Ausführung, Zyklus, LohnminutenAbsolut, Lohnminuten, FaktorGrundLohnminuten, Grundlohnminuten, ErgebnisLohnminuten, Original_AuftragNr, Original_GutschriftNummer, Original_LfdZaehler, Original_LfdNummer, Original_KapitelTeilID, Original_BaugruppeTeilID, Original_BauelementTeilID, Original_LeistungID, Original_Ausführung, Original_Zyklus, Original_LohnminutenAbsolut, Original_Lohnminuten, Original_FaktorGrundLohnminuten, Original_Grundlohnminuten, Original_ErgebnisLohnminuten)
+        End Function
+    End Class
+    
+End Namespace

@@ -1,0 +1,747 @@
+Imports Quatero.Projektauftrag.Datenzugriff.Datenquelle
+Imports Quatero.Projektauftrag.Datenzugriff.SpeziellTA
+Imports System.Data.SqlClient
+Imports System.Windows.Forms
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Vorgaben
+Imports System.ComponentModel
+
+
+Namespace tblAuftrag_Positionen_GutschriftenTableAdapters
+	
+    Partial Public Class Auftrag_Positionen_GutschriftenTableAdapter
+        Inherits Global.System.ComponentModel.Component
+		
+        ''' <summary>
+        ''' Writes one line item by filling the 129 positional parameters of the adapter's
+        ''' UpdateCommand and running the statement once. Each argument goes to the index one below
+        ''' its position in the argument list: AuftragNr, the 1st argument, goes to index 0; MENGE,
+        ''' the 8th, to index 7; MWSTID, the 126th, to index 125; and EchterZähler, the 129th, to
+        ''' index 128. Binding is by index only. Inserting, removing or reordering an argument here
+        ''' or a parameter on the command shifts every later value into another column, and nothing
+        ''' reports it as long as the types still convert. The DataObjectMethod attribute with True
+        ''' marks this overload as the default Update method for designers and data binding.
+        ''' DebuggerNonUserCode makes the debugger step over this method by default.
+        ''' </summary>
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, True)>  _
+        Public Overloads Overridable Function Update(ByVal AuftragNr As String, ByVal LfdZaehler As Integer, ByVal LfdNummer As String, ByVal UB As String, ByVal AUSNR As String, ByVal ZZ3 As String, ByVal ZZ4 As String, ByVal MENGE As Global.System.Nullable(Of Double), ByVal EINHEIT As String, ByVal EP As Global.System.Nullable(Of Double), ByVal ZEITANS As String, ByVal EPANTEL1 As Global.System.Nullable(Of Double), ByVal EPANTEL2 As Global.System.Nullable(Of Double), ByVal EPANTEL3 As Global.System.Nullable(Of Double), ByVal EPANTEL4 As Global.System.Nullable(Of Double), ByVal EPANTEL5 As Global.System.Nullable(Of Double), ByVal EPANTEL6 As Global.System.Nullable(Of Double), ByVal GP As Global.System.Nullable(Of Double), ByVal Kurz1 As String, ByVal Kurz2 As String, ByVal Kurz3 As String, ByVal Kurz4 As String, ByVal Kurz5 As String, ByVal Kurz6 As String, ByVal Kurz7 As String, ByVal Kurz8 As String, ByVal Kurz9 As String, ByVal POSART1 As String, ByVal POSART2 As String, ByVal Gruppe As String, ByVal LVGRART As String, ByVal KENNWORT As String, ByVal AUFABDM As Global.System.Nullable(Of Double), ByVal PAUSCH As Global.System.Nullable(Of Double), ByVal Posi As String, ByVal STLNR As String, ByVal VN As String, ByVal KNR1 As String, ByVal KNR2 As String, ByVal KNR3 As String, ByVal KNR4 As String, ByVal KNR5 As String, ByVal KNR6 As String, ByVal KNR7 As String, ByVal KNR8 As String, ByVal KNR9 As String, ByVal POSTYP As String, ByVal POSSTAT As String, ByVal EPAUFGL As Global.System.Nullable(Of Boolean), ByVal ZUSCHLAG As String, ByVal WIEVOR As String, ByVal KZFRMENG As String, ByVal MA As Global.System.Nullable(Of Boolean), ByVal NACHTRKZ As String, ByVal TA As String, ByVal TB As String, ByVal TEXTSYST As String, ByVal AUFABFAK As Global.System.Nullable(Of Double), ByVal AuftragsBearbeitungFelder As String, ByVal HKZ As String, ByVal LohnMinuten As Global.System.Nullable(Of Double), ByVal PreisProLohnMinute As Global.System.Nullable(Of Double), ByVal PreisProStdDurchschnitt As Global.System.Nullable(Of Double), ByVal Gemeinkosten As Global.System.Nullable(Of Double), ByVal LohngebKosten As Global.System.Nullable(Of Double), ByVal ArtikelNummer As String, ByVal BestellNummer As String, ByVal MATCHCODE As String, ByVal Suchwort As String, ByVal MengeAufmass As Global.System.Nullable(Of Double), ByVal VonAufmassBlätter As Global.System.Nullable(Of Boolean), ByVal MengeLieferschein As Global.System.Nullable(Of Double), ByVal VonLieferschein As Global.System.Nullable(Of Boolean), ByVal DataNorm As String, ByVal Multi As Global.System.Nullable(Of Double), ByVal StundenBetrag As Global.System.Nullable(Of Double), ByVal StundenAnzahl As Global.System.Nullable(Of Double), ByVal ProzentZuAbschlag As Global.System.Nullable(Of Double), ByVal Langtext As String, ByVal ArtikelAuswahl As Global.System.Nullable(Of Short), ByVal ZeilenTyp As Global.System.Nullable(Of Short), ByVal VonLfdNr As String, ByVal BisLfdNr As String, ByVal PaketPreis As Global.System.Nullable(Of Double), ByVal PaketPreisMat As Global.System.Nullable(Of Double), ByVal PaketPreisLohn As Global.System.Nullable(Of Double), ByVal PaketMenge As Global.System.Nullable(Of Double), ByVal ZuschlagAufLohnMatBeides As Global.System.Nullable(Of Short), ByVal PreisInfoArt As String, ByVal PreisInfoPreis As Global.System.Nullable(Of Double), ByVal VonLfdZaehler As Global.System.Nullable(Of Integer), ByVal BisLfdZaehler As Global.System.Nullable(Of Integer), ByVal Kennung As Global.System.Nullable(Of Short), ByVal ZuschlagNormAltEvtlKennung As Global.System.Nullable(Of Short), ByVal KennungString As String, ByVal KURZAN As String, ByVal OZ28 As String, ByVal GaebEP As Global.System.Nullable(Of Double), ByVal GaebGB As Global.System.Nullable(Of Double), ByVal Zu_Material As Global.System.Nullable(Of Double), ByVal Zu_Lohn As Global.System.Nullable(Of Double), ByVal GutschriftNummer As String, ByVal OZ As String, ByVal Zu_Fremd As Global.System.Nullable(Of Double), ByVal ZuschlagGruppe As String, ByVal AuslösungProStd As Global.System.Nullable(Of Double), ByVal KalkIstOK As Global.System.Nullable(Of Boolean), ByVal Ausblenden As Global.System.Nullable(Of Boolean), ByVal ChildsClosed As Global.System.Nullable(Of Boolean), ByVal ZugangLagerGebucht As Global.System.Nullable(Of Double), ByVal AbgangLagerGebucht As Global.System.Nullable(Of Double), ByVal GAEB_FrMenge As Global.System.Nullable(Of Boolean), ByVal HatUnterPos As Global.System.Nullable(Of Boolean), ByVal LohnMinutenEigen As Global.System.Nullable(Of Double), ByVal LohnMinutenFremd As Global.System.Nullable(Of Double), ByVal MinutenWahl As String, ByVal Zu_Lohn_EK As Global.System.Nullable(Of Double), ByVal Zu_Material_EK As Global.System.Nullable(Of Double), ByVal Zu_Fremd_EK As Global.System.Nullable(Of Double), ByVal LfdNrTmp As Global.System.Nullable(Of Integer), ByVal TmpFormatZahl As Global.System.Nullable(Of Integer), ByVal LieferMontierenText As String, ByVal Para35Anteil As Global.System.Nullable(Of Double), ByVal KalkManuellNichtOk As Global.System.Nullable(Of Byte), ByVal BruttoPreis As Global.System.Nullable(Of Double), ByVal MWSTID As Byte, ByVal Original_AuftragNr As String, ByVal Original_EchterZähler As Integer, ByVal EchterZähler As Integer) As Integer
+            ' This is checked before any parameter is assigned, so a Nothing AuftragNr throws
+            ' without touching the command. Unlike the other strings, AuftragNr cannot be stored
+            ' as null through this method.
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.UpdateCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            ' LfdZaehler is a plain Integer, so it is always written. A caller cannot send a null
+            ' for it, and 0 is stored as 0.
+            Me.Adapter.UpdateCommand.Parameters(1).Value = CType(LfdZaehler,Integer)
+            ' This is the pattern for every string argument that follows. Nothing becomes DBNull,
+            ' and any other value is stored exactly as passed, with no trimming or length check
+            ' here. An empty string is not Nothing, so "" and Nothing end up as different values
+            ' in the column: an empty text versus a null.
+            If (LfdNummer Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(2).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(2).Value = CType(LfdNummer,String)
+            End If
+            If (UB Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(3).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(3).Value = CType(UB,String)
+            End If
+            If (AUSNR Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(4).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(4).Value = CType(AUSNR,String)
+            End If
+            If (ZZ3 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(5).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(5).Value = CType(ZZ3,String)
+            End If
+            If (ZZ4 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(6).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(6).Value = CType(ZZ4,String)
+            End If
+            ' This is the pattern for every Nullable argument that follows. A missing value
+            ' becomes DBNull, and a present value is stored as passed. Zero counts as a real
+            ' value, so MENGE = 0 stores 0 while MENGE = Nothing stores null. Code that reads the
+            ' row back has to tell the two apart.
+            If (MENGE.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(7).Value = CType(MENGE.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(7).Value = Global.System.DBNull.Value
+            End If
+            If (EINHEIT Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(8).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(8).Value = CType(EINHEIT,String)
+            End If
+            If (EP.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(9).Value = CType(EP.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(9).Value = Global.System.DBNull.Value
+            End If
+            If (ZEITANS Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(10).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(10).Value = CType(ZEITANS,String)
+            End If
+            ' EPANTEL1 to EPANTEL6 occupy the consecutive indexes 11 to 16, in argument order. The
+            ' number in each name is five below its index, so EPANTEL1 is at 11 and EPANTEL6 is at
+            ' 16.
+            If (EPANTEL1.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(11).Value = CType(EPANTEL1.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(11).Value = Global.System.DBNull.Value
+            End If
+            If (EPANTEL2.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(12).Value = CType(EPANTEL2.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(12).Value = Global.System.DBNull.Value
+            End If
+            If (EPANTEL3.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(13).Value = CType(EPANTEL3.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(13).Value = Global.System.DBNull.Value
+            End If
+            If (EPANTEL4.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(14).Value = CType(EPANTEL4.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(14).Value = Global.System.DBNull.Value
+            End If
+            If (EPANTEL5.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(15).Value = CType(EPANTEL5.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(15).Value = Global.System.DBNull.Value
+            End If
+            If (EPANTEL6.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(16).Value = CType(EPANTEL6.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(16).Value = Global.System.DBNull.Value
+            End If
+            ' GP is stored as passed and is not derived from MENGE and EP in this method. With
+            ' MENGE 3 and EP 12.5, the stored GP is whatever the caller supplies, not 37.5, unless
+            ' the caller computed it. Keeping the total consistent is the caller's job.
+            If (GP.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(17).Value = CType(GP.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(17).Value = Global.System.DBNull.Value
+            End If
+            ' Kurz1 to Kurz9 occupy indexes 18 to 26, so Kurz1 is at 18 and Kurz9 is at 26. Each
+            ' one becomes null on its own when it is Nothing.
+            If (Kurz1 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(18).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(18).Value = CType(Kurz1,String)
+            End If
+            If (Kurz2 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(19).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(19).Value = CType(Kurz2,String)
+            End If
+            If (Kurz3 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(20).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(20).Value = CType(Kurz3,String)
+            End If
+            If (Kurz4 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(21).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(21).Value = CType(Kurz4,String)
+            End If
+            If (Kurz5 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(22).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(22).Value = CType(Kurz5,String)
+            End If
+            If (Kurz6 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(23).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(23).Value = CType(Kurz6,String)
+            End If
+            If (Kurz7 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(24).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(24).Value = CType(Kurz7,String)
+            End If
+            If (Kurz8 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(25).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(25).Value = CType(Kurz8,String)
+            End If
+            If (Kurz9 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(26).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(26).Value = CType(Kurz9,String)
+            End If
+            If (POSART1 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(27).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(27).Value = CType(POSART1,String)
+            End If
+            If (POSART2 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(28).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(28).Value = CType(POSART2,String)
+            End If
+            If (Gruppe Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(29).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(29).Value = CType(Gruppe,String)
+            End If
+            If (LVGRART Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(30).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(30).Value = CType(LVGRART,String)
+            End If
+            If (KENNWORT Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(31).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(31).Value = CType(KENNWORT,String)
+            End If
+            ' AUFABDM and PAUSCH, like GP and BruttoPreis, are written independently. This method
+            ' checks no relation between prices, shares and totals.
+            If (AUFABDM.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(32).Value = CType(AUFABDM.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(32).Value = Global.System.DBNull.Value
+            End If
+            If (PAUSCH.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(33).Value = CType(PAUSCH.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(33).Value = Global.System.DBNull.Value
+            End If
+            If (Posi Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(34).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(34).Value = CType(Posi,String)
+            End If
+            If (STLNR Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(35).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(35).Value = CType(STLNR,String)
+            End If
+            If (VN Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(36).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(36).Value = CType(VN,String)
+            End If
+            ' KNR1 to KNR9 occupy indexes 37 to 45. Each one is written independently, and a
+            ' Nothing in one does not affect the others.
+            If (KNR1 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(37).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(37).Value = CType(KNR1,String)
+            End If
+            If (KNR2 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(38).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(38).Value = CType(KNR2,String)
+            End If
+            If (KNR3 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(39).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(39).Value = CType(KNR3,String)
+            End If
+            If (KNR4 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(40).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(40).Value = CType(KNR4,String)
+            End If
+            If (KNR5 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(41).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(41).Value = CType(KNR5,String)
+            End If
+            If (KNR6 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(42).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(42).Value = CType(KNR6,String)
+            End If
+            If (KNR7 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(43).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(43).Value = CType(KNR7,String)
+            End If
+            If (KNR8 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(44).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(44).Value = CType(KNR8,String)
+            End If
+            If (KNR9 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(45).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(45).Value = CType(KNR9,String)
+            End If
+            If (POSTYP Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(46).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(46).Value = CType(POSTYP,String)
+            End If
+            If (POSSTAT Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(47).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(47).Value = CType(POSSTAT,String)
+            End If
+            ' A Nullable Boolean gives three possible stored states: True, False, or a database
+            ' null when HasValue is false. The same holds for MA, VonAufmassBlätter,
+            ' VonLieferschein, KalkIstOK, Ausblenden, ChildsClosed, GAEB_FrMenge and HatUnterPos.
+            If (EPAUFGL.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(48).Value = CType(EPAUFGL.Value,Boolean)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(48).Value = Global.System.DBNull.Value
+            End If
+            If (ZUSCHLAG Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(49).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(49).Value = CType(ZUSCHLAG,String)
+            End If
+            If (WIEVOR Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(50).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(50).Value = CType(WIEVOR,String)
+            End If
+            If (KZFRMENG Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(51).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(51).Value = CType(KZFRMENG,String)
+            End If
+            If (MA.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(52).Value = CType(MA.Value,Boolean)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(52).Value = Global.System.DBNull.Value
+            End If
+            If (NACHTRKZ Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(53).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(53).Value = CType(NACHTRKZ,String)
+            End If
+            If (TA Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(54).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(54).Value = CType(TA,String)
+            End If
+            If (TB Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(55).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(55).Value = CType(TB,String)
+            End If
+            If (TEXTSYST Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(56).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(56).Value = CType(TEXTSYST,String)
+            End If
+            If (AUFABFAK.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(57).Value = CType(AUFABFAK.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(57).Value = Global.System.DBNull.Value
+            End If
+            If (AuftragsBearbeitungFelder Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(58).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(58).Value = CType(AuftragsBearbeitungFelder,String)
+            End If
+            If (HKZ Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(59).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(59).Value = CType(HKZ,String)
+            End If
+            If (LohnMinuten.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(60).Value = CType(LohnMinuten.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(60).Value = Global.System.DBNull.Value
+            End If
+            If (PreisProLohnMinute.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(61).Value = CType(PreisProLohnMinute.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(61).Value = Global.System.DBNull.Value
+            End If
+            If (PreisProStdDurchschnitt.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(62).Value = CType(PreisProStdDurchschnitt.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(62).Value = Global.System.DBNull.Value
+            End If
+            If (Gemeinkosten.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(63).Value = CType(Gemeinkosten.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(63).Value = Global.System.DBNull.Value
+            End If
+            If (LohngebKosten.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(64).Value = CType(LohngebKosten.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(64).Value = Global.System.DBNull.Value
+            End If
+            If (ArtikelNummer Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(65).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(65).Value = CType(ArtikelNummer,String)
+            End If
+            If (BestellNummer Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(66).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(66).Value = CType(BestellNummer,String)
+            End If
+            If (MATCHCODE Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(67).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(67).Value = CType(MATCHCODE,String)
+            End If
+            If (Suchwort Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(68).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(68).Value = CType(Suchwort,String)
+            End If
+            ' MengeAufmass and VonAufmassBlätter are written independently, as are
+            ' MengeLieferschein and VonLieferschein at indexes 71 and 72. No check here makes a
+            ' quantity agree with its flag.
+            If (MengeAufmass.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(69).Value = CType(MengeAufmass.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(69).Value = Global.System.DBNull.Value
+            End If
+            If (VonAufmassBlätter.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(70).Value = CType(VonAufmassBlätter.Value,Boolean)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(70).Value = Global.System.DBNull.Value
+            End If
+            If (MengeLieferschein.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(71).Value = CType(MengeLieferschein.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(71).Value = Global.System.DBNull.Value
+            End If
+            If (VonLieferschein.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(72).Value = CType(VonLieferschein.Value,Boolean)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(72).Value = Global.System.DBNull.Value
+            End If
+            If (DataNorm Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(73).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(73).Value = CType(DataNorm,String)
+            End If
+            If (Multi.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(74).Value = CType(Multi.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(74).Value = Global.System.DBNull.Value
+            End If
+            If (StundenBetrag.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(75).Value = CType(StundenBetrag.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(75).Value = Global.System.DBNull.Value
+            End If
+            If (StundenAnzahl.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(76).Value = CType(StundenAnzahl.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(76).Value = Global.System.DBNull.Value
+            End If
+            If (ProzentZuAbschlag.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(77).Value = CType(ProzentZuAbschlag.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(77).Value = Global.System.DBNull.Value
+            End If
+            If (Langtext Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(78).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(78).Value = CType(Langtext,String)
+            End If
+            ' ArtikelAuswahl, ZeilenTyp, ZuschlagAufLohnMatBeides, Kennung and
+            ' ZuschlagNormAltEvtlKennung all go in as Short. Their type limits them to -32768 to
+            ' 32767, or null.
+            If (ArtikelAuswahl.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(79).Value = CType(ArtikelAuswahl.Value,Short)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(79).Value = Global.System.DBNull.Value
+            End If
+            If (ZeilenTyp.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(80).Value = CType(ZeilenTyp.Value,Short)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(80).Value = Global.System.DBNull.Value
+            End If
+            If (VonLfdNr Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(81).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(81).Value = CType(VonLfdNr,String)
+            End If
+            If (BisLfdNr Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(82).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(82).Value = CType(BisLfdNr,String)
+            End If
+            If (PaketPreis.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(83).Value = CType(PaketPreis.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(83).Value = Global.System.DBNull.Value
+            End If
+            If (PaketPreisMat.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(84).Value = CType(PaketPreisMat.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(84).Value = Global.System.DBNull.Value
+            End If
+            If (PaketPreisLohn.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(85).Value = CType(PaketPreisLohn.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(85).Value = Global.System.DBNull.Value
+            End If
+            If (PaketMenge.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(86).Value = CType(PaketMenge.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(86).Value = Global.System.DBNull.Value
+            End If
+            If (ZuschlagAufLohnMatBeides.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(87).Value = CType(ZuschlagAufLohnMatBeides.Value,Short)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(87).Value = Global.System.DBNull.Value
+            End If
+            If (PreisInfoArt Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(88).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(88).Value = CType(PreisInfoArt,String)
+            End If
+            If (PreisInfoPreis.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(89).Value = CType(PreisInfoPreis.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(89).Value = Global.System.DBNull.Value
+            End If
+            ' VonLfdZaehler and BisLfdZaehler are Nullable Integers at indexes 90 and 91. By
+            ' contrast, VonLfdNr and BisLfdNr at indexes 81 and 82 are strings. No relation
+            ' between the two pairs, or between a From and a To value, is checked here.
+            If (VonLfdZaehler.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(90).Value = CType(VonLfdZaehler.Value,Integer)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(90).Value = Global.System.DBNull.Value
+            End If
+            If (BisLfdZaehler.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(91).Value = CType(BisLfdZaehler.Value,Integer)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(91).Value = Global.System.DBNull.Value
+            End If
+            If (Kennung.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(92).Value = CType(Kennung.Value,Short)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(92).Value = Global.System.DBNull.Value
+            End If
+            If (ZuschlagNormAltEvtlKennung.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(93).Value = CType(ZuschlagNormAltEvtlKennung.Value,Short)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(93).Value = Global.System.DBNull.Value
+            End If
+            If (KennungString Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(94).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(94).Value = CType(KennungString,String)
+            End If
+            If (KURZAN Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(95).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(95).Value = CType(KURZAN,String)
+            End If
+            If (OZ28 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(96).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(96).Value = CType(OZ28,String)
+            End If
+            If (GaebEP.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(97).Value = CType(GaebEP.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(97).Value = Global.System.DBNull.Value
+            End If
+            If (GaebGB.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(98).Value = CType(GaebGB.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(98).Value = Global.System.DBNull.Value
+            End If
+            If (Zu_Material.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(99).Value = CType(Zu_Material.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(99).Value = Global.System.DBNull.Value
+            End If
+            If (Zu_Lohn.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(100).Value = CType(Zu_Lohn.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(100).Value = Global.System.DBNull.Value
+            End If
+            ' GutschriftNummer may be Nothing and is then stored as null. Unlike AuftragNr, this
+            ' method does not require it.
+            If (GutschriftNummer Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(101).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(101).Value = CType(GutschriftNummer,String)
+            End If
+            If (OZ Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(102).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(102).Value = CType(OZ,String)
+            End If
+            If (Zu_Fremd.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(103).Value = CType(Zu_Fremd.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(103).Value = Global.System.DBNull.Value
+            End If
+            If (ZuschlagGruppe Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(104).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(104).Value = CType(ZuschlagGruppe,String)
+            End If
+            If (AuslösungProStd.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(105).Value = CType(AuslösungProStd.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(105).Value = Global.System.DBNull.Value
+            End If
+            If (KalkIstOK.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(106).Value = CType(KalkIstOK.Value,Boolean)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(106).Value = Global.System.DBNull.Value
+            End If
+            If (Ausblenden.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(107).Value = CType(Ausblenden.Value,Boolean)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(107).Value = Global.System.DBNull.Value
+            End If
+            If (ChildsClosed.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(108).Value = CType(ChildsClosed.Value,Boolean)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(108).Value = Global.System.DBNull.Value
+            End If
+            If (ZugangLagerGebucht.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(109).Value = CType(ZugangLagerGebucht.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(109).Value = Global.System.DBNull.Value
+            End If
+            If (AbgangLagerGebucht.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(110).Value = CType(AbgangLagerGebucht.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(110).Value = Global.System.DBNull.Value
+            End If
+            If (GAEB_FrMenge.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(111).Value = CType(GAEB_FrMenge.Value,Boolean)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(111).Value = Global.System.DBNull.Value
+            End If
+            If (HatUnterPos.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(112).Value = CType(HatUnterPos.Value,Boolean)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(112).Value = Global.System.DBNull.Value
+            End If
+            If (LohnMinutenEigen.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(113).Value = CType(LohnMinutenEigen.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(113).Value = Global.System.DBNull.Value
+            End If
+            If (LohnMinutenFremd.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(114).Value = CType(LohnMinutenFremd.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(114).Value = Global.System.DBNull.Value
+            End If
+            If (MinutenWahl Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(115).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(115).Value = CType(MinutenWahl,String)
+            End If
+            If (Zu_Lohn_EK.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(116).Value = CType(Zu_Lohn_EK.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(116).Value = Global.System.DBNull.Value
+            End If
+            If (Zu_Material_EK.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(117).Value = CType(Zu_Material_EK.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(117).Value = Global.System.DBNull.Value
+            End If
+            If (Zu_Fremd_EK.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(118).Value = CType(Zu_Fremd_EK.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(118).Value = Global.System.DBNull.Value
+            End If
+            ' LfdNrTmp and TmpFormatZahl are Nullable Integers at indexes 119 and 120. They are
+            ' stored as passed, or as null.
+            If (LfdNrTmp.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(119).Value = CType(LfdNrTmp.Value,Integer)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(119).Value = Global.System.DBNull.Value
+            End If
+            If (TmpFormatZahl.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(120).Value = CType(TmpFormatZahl.Value,Integer)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(120).Value = Global.System.DBNull.Value
+            End If
+            If (LieferMontierenText Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(121).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(121).Value = CType(LieferMontierenText,String)
+            End If
+            If (Para35Anteil.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(122).Value = CType(Para35Anteil.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(122).Value = Global.System.DBNull.Value
+            End If
+            ' KalkManuellNichtOk is a Nullable Byte, not a Boolean like the flags around it. It
+            ' accepts 0 to 255 or null, so values other than 0 and 1 pass through unchanged.
+            If (KalkManuellNichtOk.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(123).Value = CType(KalkManuellNichtOk.Value,Byte)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(123).Value = Global.System.DBNull.Value
+            End If
+            ' BruttoPreis at index 124 is the last nullable value. MWSTID at index 125 follows it
+            ' and is always written.
+            If (BruttoPreis.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(124).Value = CType(BruttoPreis.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(124).Value = Global.System.DBNull.Value
+            End If
+            ' MWSTID is a plain Byte, not a Nullable. It is always written, the type limits it to
+            ' 0 to 255, and a caller cannot store a database null through this argument.
+            Me.Adapter.UpdateCommand.Parameters(125).Value = CType(MWSTID,Byte)
+            ' This check runs after parameters 0 to 125 have already been overwritten on the
+            ' shared command. A Nothing here throws before the statement runs, but those new
+            ' values stay on the command object. Only AuftragNr and Original_AuftragNr are
+            ' rejected when Nothing; every other string argument is stored as a database null
+            ' instead.
+            If (Original_AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("Original_AuftragNr")
+            Else
+                Me.Adapter.UpdateCommand.Parameters(126).Value = CType(Original_AuftragNr,String)
+            End If
+            ' Original_EchterZähler and EchterZähler are separate plain Integers at indexes 127
+            ' and 128. Neither can be null, and both are always written. Swapping the two in a
+            ' call changes which value goes to which parameter, and nothing reports it.
+            Me.Adapter.UpdateCommand.Parameters(127).Value = CType(Original_EchterZähler,Integer)
+            Me.Adapter.UpdateCommand.Parameters(128).Value = CType(EchterZähler,Integer)
+            ' The state is captured before opening so the Finally block can tell whether this
+            ' method opened the connection. A connection the caller had already opened, for
+            ' example to run several updates in one transaction, is still open afterwards.
+            Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.UpdateCommand.Connection.State
+            ' ConnectionState is a flag set, so only the Open bit is tested, using And. Any state
+            ' that carries the Open bit counts as open and is not opened a second time.
+            If ((Me.Adapter.UpdateCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                        <> Global.System.Data.ConnectionState.Open) Then
+                ' If Open throws, the Try block has not started yet. The Finally block then does
+                ' not run, and no statement has been sent.
+                Me.Adapter.UpdateCommand.Connection.Open
+            End If
+            Try 
+                ' ExecuteNonQuery returns the number of rows the server reports as affected. A
+                ' result of 0 means no row matched the statement's condition and nothing was
+                ' saved. This method raises no exception in that case, so callers that rely on the
+                ' write must check the result themselves. SqlClient returns -1 when row counting
+                ' is switched off on the server side, so -1 does not mean failure either.
+                Dim returnValue As Integer = Me.Adapter.UpdateCommand.ExecuteNonQuery
+                Return returnValue
+            Finally
+                ' This runs whether ExecuteNonQuery returns or throws. Only a connection that was
+                ' Closed before the call is closed again here. A connection in any other prior
+                ' state is left as the statement leaves it.
+                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                    Me.Adapter.UpdateCommand.Connection.Close
+                End If
+            End Try
+        End Function
+		
+    End Class
+	
+End Namespace

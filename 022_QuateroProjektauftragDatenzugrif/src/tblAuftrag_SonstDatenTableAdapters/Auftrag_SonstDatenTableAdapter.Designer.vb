@@ -1,0 +1,779 @@
+Namespace tblAuftrag_SonstDatenTableAdapters
+    
+    '''<summary>
+    '''Represents the connection and commands used to retrieve and save data.
+    '''</summary>
+    <Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     Global.System.ComponentModel.ToolboxItem(true),  _
+     Global.System.ComponentModel.DataObjectAttribute(true),  _
+     Global.System.ComponentModel.DesignerAttribute("Microsoft.VSDesigner.DataSource.Design.TableAdapterDesigner, Microsoft.VSDesigner"& _ 
+        ", Version=10.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+    Public Class Auftrag_SonstDatenTableAdapter
+        Inherits Global.System.ComponentModel.Component
+        
+        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
+        
+        Private _connection As Global.System.Data.SqlClient.SqlConnection
+        
+        Private _transaction As Global.System.Data.SqlClient.SqlTransaction
+        
+        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        
+        Private _clearBeforeFill As Boolean
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.ClearBeforeFill = true
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
+            Get
+                If (Me._adapter Is Nothing) Then
+                    Me.InitAdapter
+                End If
+                Return Me._adapter
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
+            Get
+                If (Me._connection Is Nothing) Then
+                    Me.InitConnection
+                End If
+                Return Me._connection
+            End Get
+            Set
+                Me._connection = value
+                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
+                    Me.Adapter.InsertCommand.Connection = value
+                End If
+                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
+                    Me.Adapter.DeleteCommand.Connection = value
+                End If
+                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
+                    Me.Adapter.UpdateCommand.Connection = value
+                End If
+                Dim i As Integer = 0
+                Do While (i < Me.CommandCollection.Length)
+                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
+                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
+                    End If
+                    i = (i + 1)
+                Loop
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Friend Property Transaction() As Global.System.Data.SqlClient.SqlTransaction
+            Get
+                Return Me._transaction
+            End Get
+            Set
+                Me._transaction = value
+                Dim i As Integer = 0
+                Do While (i < Me.CommandCollection.Length)
+                    Me.CommandCollection(i).Transaction = Me._transaction
+                    i = (i + 1)
+                Loop
+                If ((Not (Me.Adapter) Is Nothing)  _
+                            AndAlso (Not (Me.Adapter.DeleteCommand) Is Nothing)) Then
+                    Me.Adapter.DeleteCommand.Transaction = Me._transaction
+                End If
+                If ((Not (Me.Adapter) Is Nothing)  _
+                            AndAlso (Not (Me.Adapter.InsertCommand) Is Nothing)) Then
+                    Me.Adapter.InsertCommand.Transaction = Me._transaction
+                End If
+                If ((Not (Me.Adapter) Is Nothing)  _
+                            AndAlso (Not (Me.Adapter.UpdateCommand) Is Nothing)) Then
+                    Me.Adapter.UpdateCommand.Transaction = Me._transaction
+                End If
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
+            Get
+                If (Me._commandCollection Is Nothing) Then
+                    Me.InitCommandCollection
+                End If
+                Return Me._commandCollection
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Public Property ClearBeforeFill() As Boolean
+            Get
+                Return Me._clearBeforeFill
+            End Get
+            Set
+                Me._clearBeforeFill = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Private Sub InitAdapter()
+            Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
+            Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
+            tableMapping.SourceTable = "Table"
+            tableMapping.DataSetTable = "Auftrag_SonstDaten"
+            tableMapping.ColumnMappings.Add("AuftragNr", "AuftragNr")
+            tableMapping.ColumnMappings.Add("Status", "Status")
+            tableMapping.ColumnMappings.Add("SonstKey", "SonstKey")
+            tableMapping.ColumnMappings.Add("WertID", "WertID")
+            tableMapping.ColumnMappings.Add("Wert", "Wert")
+            Me._adapter.TableMappings.Add(tableMapping)
+            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
+            Me._adapter.DeleteCommand.Connection = Me.Connection
+            Me._adapter.DeleteCommand.CommandText = "DELETE FROM Auftrag_SonstDaten"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"WHERE (AuftragNr = @Original_AuftragNr) AND (Status "& _ 
+                "= @Original_Status) AND (SonstKey = @Original_SonstKey) AND (WertID = @Original_W"& _ 
+                "ertID) OR"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"         (AuftragNr = @Original_AuftragNr) AND (Status = @Original_"& _ 
+                "Status) AND (SonstKey = @Original_SonstKey) AND (WertID = @Original_WertID)"
+            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_AuftragNr", Global.System.Data.SqlDbType.VarChar, 10, Global.System.Data.ParameterDirection.Input, 0, 0, "AuftragNr", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Status", Global.System.Data.SqlDbType.SmallInt, 2, Global.System.Data.ParameterDirection.Input, 0, 0, "Status", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_SonstKey", Global.System.Data.SqlDbType.VarChar, 10, Global.System.Data.ParameterDirection.Input, 0, 0, "SonstKey", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_WertID", Global.System.Data.SqlDbType.Int, 4, Global.System.Data.ParameterDirection.Input, 0, 0, "WertID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
+            Me._adapter.InsertCommand.Connection = Me.Connection
+            Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[Auftrag_SonstDaten] ([AuftragNr], [Status], [SonstKey], [WertI"& _ 
+                "D], [Wert]) VALUES (@AuftragNr, @Status, @SonstKey, @WertID, @Wert);"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"SELECT AuftragNr"& _ 
+                ", Status, SonstKey, WertID, Wert FROM Auftrag_SonstDaten WHERE (AuftragNr = @Auft"& _ 
+                "ragNr) AND (SonstKey = @SonstKey) AND (Status = @Status) AND (WertID = @WertID)"
+            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AuftragNr", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "AuftragNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Status", Global.System.Data.SqlDbType.SmallInt, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Status", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SonstKey", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "SonstKey", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@WertID", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "WertID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Wert", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Wert", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
+            Me._adapter.UpdateCommand.Connection = Me.Connection
+            Me._adapter.UpdateCommand.CommandText = "UPDATE Auftrag_SonstDaten"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"SET    AuftragNr = @AuftragNr, Status "& _ 
+                "= @Status, SonstKey = @SonstKey, WertID = @WertID, Wert = @Wert"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"WH"& _ 
+                "ERE (AuftragNr = @Original_AuftragNr) AND (Status = @Original_Status) AND (SonstK"& _ 
+                "ey = @Original_SonstKey) AND (WertID = @Original_WertID);   "&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"SELECT AuftragNr"& _ 
+                ", Status, SonstKey, WertID, Wert FROM Auftrag_SonstDaten WHERE (AuftragNr = @Auft"& _ 
+                "ragNr) AND (SonstKey = @SonstKey) AND (Status = @Status) AND (WertID = @WertID)"
+            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AuftragNr", Global.System.Data.SqlDbType.VarChar, 10, Global.System.Data.ParameterDirection.Input, 0, 0, "AuftragNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Status", Global.System.Data.SqlDbType.SmallInt, 2, Global.System.Data.ParameterDirection.Input, 0, 0, "Status", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SonstKey", Global.System.Data.SqlDbType.VarChar, 10, Global.System.Data.ParameterDirection.Input, 0, 0, "SonstKey", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@WertID", Global.System.Data.SqlDbType.Int, 4, Global.System.Data.ParameterDirection.Input, 0, 0, "WertID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Wert", Global.System.Data.SqlDbType.Text, 2147483647, Global.System.Data.ParameterDirection.Input, 0, 0, "Wert", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_AuftragNr", Global.System.Data.SqlDbType.VarChar, 10, Global.System.Data.ParameterDirection.Input, 0, 0, "AuftragNr", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Status", Global.System.Data.SqlDbType.SmallInt, 2, Global.System.Data.ParameterDirection.Input, 0, 0, "Status", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_SonstKey", Global.System.Data.SqlDbType.VarChar, 10, Global.System.Data.ParameterDirection.Input, 0, 0, "SonstKey", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_WertID", Global.System.Data.SqlDbType.Int, 4, Global.System.Data.ParameterDirection.Input, 0, 0, "WertID", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Private Sub InitConnection()
+            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
+            Me._connection.ConnectionString = My.MySettings.Default.DBConnect
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
+        Private Sub InitCommandCollection()
+            Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(9) {}
+            Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
+            Me._commandCollection(0).Connection = Me.Connection
+            Me._commandCollection(0).CommandText = "SELECT AuftragNr, Status, SonstKey, WertID, Wert FROM dbo.Auftrag_SonstDaten"
+            Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(1) = New Global.System.Data.SqlClient.SqlCommand()
+            Me._commandCollection(1).Connection = Me.Connection
+            Me._commandCollection(1).CommandText = "SELECT AuftragNr, Status, SonstKey, WertID, Wert FROM dbo.Auftrag_SonstDaten WHERE"& _ 
+                " AuftragNr=@AuftragNr  AND Status=@AuftragStatus AND SonstKey=@SonstKey AND WertI"& _ 
+                "D=@Art "
+            Me._commandCollection(1).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(1).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AuftragNr", Global.System.Data.SqlDbType.VarChar, 10, Global.System.Data.ParameterDirection.Input, 0, 0, "AuftragNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(1).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AuftragStatus", Global.System.Data.SqlDbType.SmallInt, 2, Global.System.Data.ParameterDirection.Input, 0, 0, "Status", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(1).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SonstKey", Global.System.Data.SqlDbType.VarChar, 10, Global.System.Data.ParameterDirection.Input, 0, 0, "SonstKey", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(1).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Art", Global.System.Data.SqlDbType.Int, 4, Global.System.Data.ParameterDirection.Input, 0, 0, "WertID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(2) = New Global.System.Data.SqlClient.SqlCommand()
+            Me._commandCollection(2).Connection = Me.Connection
+            Me._commandCollection(2).CommandText = "SELECT AuftragNr, Status, SonstKey, WertID, Wert FROM dbo.Auftrag_SonstDaten WHERE"& _ 
+                " AuftragNr=@AuftragNr"
+            Me._commandCollection(2).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(2).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AuftragNr", Global.System.Data.SqlDbType.VarChar, 10, Global.System.Data.ParameterDirection.Input, 0, 0, "AuftragNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(3) = New Global.System.Data.SqlClient.SqlCommand()
+            Me._commandCollection(3).Connection = Me.Connection
+            Me._commandCollection(3).CommandText = "SELECT AuftragNr, Status, SonstKey, WertID, Wert FROM dbo.Auftrag_SonstDaten"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"WHERE AuftragNr=@Auftr"& _ 
+                "agNr AND Status=@AuftragStatus"
+            Me._commandCollection(3).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(3).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AuftragNr", Global.System.Data.SqlDbType.VarChar, 10, Global.System.Data.ParameterDirection.Input, 0, 0, "AuftragNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(3).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AuftragStatus", Global.System.Data.SqlDbType.SmallInt, 2, Global.System.Data.ParameterDirection.Input, 0, 0, "Status", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(4) = New Global.System.Data.SqlClient.SqlCommand()
+            Me._commandCollection(4).Connection = Me.Connection
+            Me._commandCollection(4).CommandText = "SELECT AuftragNr, Status, SonstKey, WertID, Wert FROM dbo.Auftrag_SonstDaten"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"WHERE AuftragNr=@Auftr"& _ 
+                "agNr AND Status=@AuftragStatus AND SonstKey=@SonstKey"
+            Me._commandCollection(4).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(4).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AuftragNr", Global.System.Data.SqlDbType.VarChar, 10, Global.System.Data.ParameterDirection.Input, 0, 0, "AuftragNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(4).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AuftragStatus", Global.System.Data.SqlDbType.SmallInt, 2, Global.System.Data.ParameterDirection.Input, 0, 0, "Status", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(4).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SonstKey", Global.System.Data.SqlDbType.VarChar, 10, Global.System.Data.ParameterDirection.Input, 0, 0, "SonstKey", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(5) = New Global.System.Data.SqlClient.SqlCommand()
+            Me._commandCollection(5).Connection = Me.Connection
+            Me._commandCollection(5).CommandText = "SELECT AuftragNr, Status, SonstKey, WertID, Wert FROM dbo.Auftrag_SonstDaten"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"WHERE AuftragNr=@Auftr"& _ 
+                "agNr AND WertID=@WertID"
+            Me._commandCollection(5).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(5).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AuftragNr", Global.System.Data.SqlDbType.VarChar, 10, Global.System.Data.ParameterDirection.Input, 0, 0, "AuftragNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(5).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@WertID", Global.System.Data.SqlDbType.Int, 4, Global.System.Data.ParameterDirection.Input, 0, 0, "WertID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(6) = New Global.System.Data.SqlClient.SqlCommand()
+            Me._commandCollection(6).Connection = Me.Connection
+            Me._commandCollection(6).CommandText = "SELECT AuftragNr, Status, SonstKey, WertID, Wert FROM dbo.Auftrag_SonstDaten WHERE"& _ 
+                " AuftragNr=@AuftragNr AND Status=@AuftragStatus AND SonstKey=@SonstKey AND WertID"& _ 
+                "=@WertID"
+            Me._commandCollection(6).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(6).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AuftragNr", Global.System.Data.SqlDbType.VarChar, 10, Global.System.Data.ParameterDirection.Input, 0, 0, "AuftragNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(6).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AuftragStatus", Global.System.Data.SqlDbType.SmallInt, 2, Global.System.Data.ParameterDirection.Input, 0, 0, "Status", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(6).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@SonstKey", Global.System.Data.SqlDbType.VarChar, 10, Global.System.Data.ParameterDirection.Input, 0, 0, "SonstKey", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(6).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@WertID", Global.System.Data.SqlDbType.Int, 4, Global.System.Data.ParameterDirection.Input, 0, 0, "WertID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(7) = New Global.System.Data.SqlClient.SqlCommand()
+            Me._commandCollection(7).Connection = Me.Connection
+            Me._commandCollection(7).CommandText = "SELECT AuftragNr, Status, SonstKey, WertID, Wert FROM dbo.Auftrag_SonstDaten WHERE"& _ 
+                " AuftragNr=@AuftragNr AND Status=@AuftragStatus AND WertID=@WertID"
+            Me._commandCollection(7).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(7).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AuftragNr", Global.System.Data.SqlDbType.VarChar, 10, Global.System.Data.ParameterDirection.Input, 0, 0, "AuftragNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(7).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AuftragStatus", Global.System.Data.SqlDbType.SmallInt, 2, Global.System.Data.ParameterDirection.Input, 0, 0, "Status", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(7).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@WertID", Global.System.Data.SqlDbType.Int, 4, Global.System.Data.ParameterDirection.Input, 0, 0, "WertID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(8) = New Global.System.Data.SqlClient.SqlCommand()
+            Me._commandCollection(8).Connection = Me.Connection
+            Me._commandCollection(8).CommandText = "SELECT AuftragNr, Status, SonstKey, WertID, Wert FROM dbo.Auftrag_SonstDaten"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"WHERE AuftragNr=@Auftr"& _ 
+                "agNr AND WertID=17"
+            Me._commandCollection(8).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(8).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AuftragNr", Global.System.Data.SqlDbType.VarChar, 10, Global.System.Data.ParameterDirection.Input, 0, 0, "AuftragNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(9) = New Global.System.Data.SqlClient.SqlCommand()
+            Me._commandCollection(9).Connection = Me.Connection
+            Me._commandCollection(9).CommandText = "SELECT AuftragNr, Status, SonstKey, WertID, Wert FROM dbo.Auftrag_SonstDaten WHERE"& _ 
+                " AuftragNr=@AuftragNr AND Status=0 AND SonstKey='' AND WertID=13"
+            Me._commandCollection(9).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(9).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AuftragNr", Global.System.Data.SqlDbType.VarChar, 10, Global.System.Data.ParameterDirection.Input, 0, 0, "AuftragNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
+        Public Overloads Overridable Function Fill(ByVal dataTable As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable) As Integer
+            Me.Adapter.SelectCommand = Me.CommandCollection(0)
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
+            Return returnValue
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
+        Public Overloads Overridable Function GetData() As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable
+            Me.Adapter.SelectCommand = Me.CommandCollection(0)
+            Dim dataTable As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable = New tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable()
+            Me.Adapter.Fill(dataTable)
+            Return dataTable
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, false)>  _
+        Public Overloads Overridable Function FillBy(ByVal dataTable As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable, ByVal AuftragNr As String, ByVal AuftragStatus As Short, ByVal SonstKey As String, ByVal Art As Integer) As Integer
+            Me.Adapter.SelectCommand = Me.CommandCollection(1)
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            Me.Adapter.SelectCommand.Parameters(1).Value = CType(AuftragStatus,Short)
+            If (SonstKey Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("SonstKey")
+            Else
+                Me.Adapter.SelectCommand.Parameters(2).Value = CType(SonstKey,String)
+            End If
+            Me.Adapter.SelectCommand.Parameters(3).Value = CType(Art,Integer)
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
+            Return returnValue
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
+        Public Overloads Overridable Function GetDataBy(ByVal AuftragNr As String, ByVal AuftragStatus As Short, ByVal SonstKey As String, ByVal Art As Integer) As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable
+            Me.Adapter.SelectCommand = Me.CommandCollection(1)
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            Me.Adapter.SelectCommand.Parameters(1).Value = CType(AuftragStatus,Short)
+            If (SonstKey Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("SonstKey")
+            Else
+                Me.Adapter.SelectCommand.Parameters(2).Value = CType(SonstKey,String)
+            End If
+            Me.Adapter.SelectCommand.Parameters(3).Value = CType(Art,Integer)
+            Dim dataTable As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable = New tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable()
+            Me.Adapter.Fill(dataTable)
+            Return dataTable
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, false)>  _
+        Public Overloads Overridable Function FillByAuftragNr(ByVal dataTable As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable, ByVal AuftragNr As String) As Integer
+            Me.Adapter.SelectCommand = Me.CommandCollection(2)
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
+            Return returnValue
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
+        Public Overloads Overridable Function GetDataByAuftragNr(ByVal AuftragNr As String) As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable
+            Me.Adapter.SelectCommand = Me.CommandCollection(2)
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            Dim dataTable As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable = New tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable()
+            Me.Adapter.Fill(dataTable)
+            Return dataTable
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, false)>  _
+        Public Overloads Overridable Function FillByAuftragNr_Status(ByVal dataTable As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable, ByVal AuftragNr As String, ByVal AuftragStatus As Short) As Integer
+            Me.Adapter.SelectCommand = Me.CommandCollection(3)
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            Me.Adapter.SelectCommand.Parameters(1).Value = CType(AuftragStatus,Short)
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
+            Return returnValue
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
+        Public Overloads Overridable Function GetDataByAuftragNr_Status(ByVal AuftragNr As String, ByVal AuftragStatus As Short) As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable
+            Me.Adapter.SelectCommand = Me.CommandCollection(3)
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            Me.Adapter.SelectCommand.Parameters(1).Value = CType(AuftragStatus,Short)
+            Dim dataTable As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable = New tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable()
+            Me.Adapter.Fill(dataTable)
+            Return dataTable
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, false)>  _
+        Public Overloads Overridable Function FillByAuftragNr_Status_SonstKey(ByVal dataTable As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable, ByVal AuftragNr As String, ByVal AuftragStatus As Short, ByVal SonstKey As String) As Integer
+            Me.Adapter.SelectCommand = Me.CommandCollection(4)
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            Me.Adapter.SelectCommand.Parameters(1).Value = CType(AuftragStatus,Short)
+            If (SonstKey Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("SonstKey")
+            Else
+                Me.Adapter.SelectCommand.Parameters(2).Value = CType(SonstKey,String)
+            End If
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
+            Return returnValue
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
+        Public Overloads Overridable Function GetDataByAuftragNr_Status_SonstKey(ByVal AuftragNr As String, ByVal AuftragStatus As Short, ByVal SonstKey As String) As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable
+            Me.Adapter.SelectCommand = Me.CommandCollection(4)
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            Me.Adapter.SelectCommand.Parameters(1).Value = CType(AuftragStatus,Short)
+            If (SonstKey Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("SonstKey")
+            Else
+                Me.Adapter.SelectCommand.Parameters(2).Value = CType(SonstKey,String)
+            End If
+            Dim dataTable As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable = New tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable()
+            Me.Adapter.Fill(dataTable)
+            Return dataTable
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, false)>  _
+        Public Overloads Overridable Function FillByAuftragNr_WertID(ByVal dataTable As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable, ByVal AuftragNr As String, ByVal WertID As Integer) As Integer
+            Me.Adapter.SelectCommand = Me.CommandCollection(5)
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            Me.Adapter.SelectCommand.Parameters(1).Value = CType(WertID,Integer)
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
+            Return returnValue
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
+        Public Overloads Overridable Function GetDataByAuftragNr_WertID(ByVal AuftragNr As String, ByVal WertID As Integer) As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable
+            Me.Adapter.SelectCommand = Me.CommandCollection(5)
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            Me.Adapter.SelectCommand.Parameters(1).Value = CType(WertID,Integer)
+            Dim dataTable As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable = New tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable()
+            Me.Adapter.Fill(dataTable)
+            Return dataTable
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, false)>  _
+        Public Overloads Overridable Function FillByAuftragNrStatusSonstKeyWertID(ByVal dataTable As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable, ByVal AuftragNr As String, ByVal AuftragStatus As Short, ByVal SonstKey As String, ByVal WertID As Integer) As Integer
+            Me.Adapter.SelectCommand = Me.CommandCollection(6)
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            Me.Adapter.SelectCommand.Parameters(1).Value = CType(AuftragStatus,Short)
+            If (SonstKey Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("SonstKey")
+            Else
+                Me.Adapter.SelectCommand.Parameters(2).Value = CType(SonstKey,String)
+            End If
+            Me.Adapter.SelectCommand.Parameters(3).Value = CType(WertID,Integer)
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
+            Return returnValue
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
+        Public Overloads Overridable Function GetDataByAuftragNrStatusSonstKeyWertID(ByVal AuftragNr As String, ByVal AuftragStatus As Short, ByVal SonstKey As String, ByVal WertID As Integer) As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable
+            Me.Adapter.SelectCommand = Me.CommandCollection(6)
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            Me.Adapter.SelectCommand.Parameters(1).Value = CType(AuftragStatus,Short)
+            If (SonstKey Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("SonstKey")
+            Else
+                Me.Adapter.SelectCommand.Parameters(2).Value = CType(SonstKey,String)
+            End If
+            Me.Adapter.SelectCommand.Parameters(3).Value = CType(WertID,Integer)
+            Dim dataTable As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable = New tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable()
+            Me.Adapter.Fill(dataTable)
+            Return dataTable
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, false)>  _
+        Public Overloads Overridable Function FillByAuftragNrStatusWertID(ByVal dataTable As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable, ByVal AuftragNr As String, ByVal AuftragStatus As Short, ByVal WertID As Integer) As Integer
+            Me.Adapter.SelectCommand = Me.CommandCollection(7)
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            Me.Adapter.SelectCommand.Parameters(1).Value = CType(AuftragStatus,Short)
+            Me.Adapter.SelectCommand.Parameters(2).Value = CType(WertID,Integer)
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
+            Return returnValue
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
+        Public Overloads Overridable Function GetDataByAuftragNrStatusWertID(ByVal AuftragNr As String, ByVal AuftragStatus As Short, ByVal WertID As Integer) As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable
+            Me.Adapter.SelectCommand = Me.CommandCollection(7)
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            Me.Adapter.SelectCommand.Parameters(1).Value = CType(AuftragStatus,Short)
+            Me.Adapter.SelectCommand.Parameters(2).Value = CType(WertID,Integer)
+            Dim dataTable As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable = New tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable()
+            Me.Adapter.Fill(dataTable)
+            Return dataTable
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, false)>  _
+        Public Overloads Overridable Function FillPosLfdZaehler(ByVal dataTable As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable, ByVal AuftragNr As String) As Integer
+            Me.Adapter.SelectCommand = Me.CommandCollection(8)
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
+            Return returnValue
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
+        Public Overloads Overridable Function GetPosLfdZaehler(ByVal AuftragNr As String) As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable
+            Me.Adapter.SelectCommand = Me.CommandCollection(8)
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            Dim dataTable As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable = New tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable()
+            Me.Adapter.Fill(dataTable)
+            Return dataTable
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
+        Public Overloads Overridable Function GetUPosLfdZaehler(ByVal AuftragNr As String) As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable
+            Me.Adapter.SelectCommand = Me.CommandCollection(9)
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            Dim dataTable As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable = New tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable()
+            Me.Adapter.Fill(dataTable)
+            Return dataTable
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+        Public Overloads Overridable Function Update(ByVal dataTable As tblAuftrag_SonstDaten.Auftrag_SonstDatenDataTable) As Integer
+            Return Me.Adapter.Update(dataTable)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+        Public Overloads Overridable Function Update(ByVal dataSet As tblAuftrag_SonstDaten) As Integer
+            Return Me.Adapter.Update(dataSet, "Auftrag_SonstDaten")
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+        Public Overloads Overridable Function Update(ByVal dataRow As Global.System.Data.DataRow) As Integer
+            Return Me.Adapter.Update(New Global.System.Data.DataRow() {dataRow})
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+        Public Overloads Overridable Function Update(ByVal dataRows() As Global.System.Data.DataRow) As Integer
+            Return Me.Adapter.Update(dataRows)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Delete, true)>  _
+        Public Overloads Overridable Function Delete(ByVal Original_AuftragNr As String, ByVal Original_Status As Short, ByVal Original_SonstKey As String, ByVal Original_WertID As Integer) As Integer
+            If (Original_AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("Original_AuftragNr")
+            Else
+                Me.Adapter.DeleteCommand.Parameters(0).Value = CType(Original_AuftragNr,String)
+            End If
+            Me.Adapter.DeleteCommand.Parameters(1).Value = CType(Original_Status,Short)
+            If (Original_SonstKey Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("Original_SonstKey")
+            Else
+                Me.Adapter.DeleteCommand.Parameters(2).Value = CType(Original_SonstKey,String)
+            End If
+            Me.Adapter.DeleteCommand.Parameters(3).Value = CType(Original_WertID,Integer)
+            Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.DeleteCommand.Connection.State
+            If ((Me.Adapter.DeleteCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                        <> Global.System.Data.ConnectionState.Open) Then
+                Me.Adapter.DeleteCommand.Connection.Open
+            End If
+            Try 
+                Dim returnValue As Integer = Me.Adapter.DeleteCommand.ExecuteNonQuery
+                Return returnValue
+            Finally
+                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                    Me.Adapter.DeleteCommand.Connection.Close
+                End If
+            End Try
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Insert, true)>  _
+        Public Overloads Overridable Function Insert(ByVal AuftragNr As String, ByVal Status As Short, ByVal SonstKey As String, ByVal WertID As Integer, ByVal Wert As String) As Integer
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.InsertCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            Me.Adapter.InsertCommand.Parameters(1).Value = CType(Status,Short)
+            If (SonstKey Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("SonstKey")
+            Else
+                Me.Adapter.InsertCommand.Parameters(2).Value = CType(SonstKey,String)
+            End If
+            Me.Adapter.InsertCommand.Parameters(3).Value = CType(WertID,Integer)
+            If (Wert Is Nothing) Then
+                Me.Adapter.InsertCommand.Parameters(4).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.InsertCommand.Parameters(4).Value = CType(Wert,String)
+            End If
+            Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.InsertCommand.Connection.State
+            If ((Me.Adapter.InsertCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                        <> Global.System.Data.ConnectionState.Open) Then
+                Me.Adapter.InsertCommand.Connection.Open
+            End If
+            Try 
+                Dim returnValue As Integer = Me.Adapter.InsertCommand.ExecuteNonQuery
+                Return returnValue
+            Finally
+                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                    Me.Adapter.InsertCommand.Connection.Close
+                End If
+            End Try
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
+        Public Overloads Overridable Function Update(ByVal AuftragNr As String, ByVal Status As Short, ByVal SonstKey As String, ByVal WertID As Integer, ByVal Wert As String, ByVal Original_AuftragNr As String, ByVal Original_Status As Short, ByVal Original_SonstKey As String, ByVal Original_WertID As Integer) As Integer
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.UpdateCommand.Parameters(0).Value = CType(AuftragNr,String)
+            End If
+            Me.Adapter.UpdateCommand.Parameters(1).Value = CType(Status,Short)
+            If (SonstKey Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("SonstKey")
+            Else
+                Me.Adapter.UpdateCommand.Parameters(2).Value = CType(SonstKey,String)
+            End If
+            Me.Adapter.UpdateCommand.Parameters(3).Value = CType(WertID,Integer)
+            If (Wert Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(4).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(4).Value = CType(Wert,String)
+            End If
+            If (Original_AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("Original_AuftragNr")
+            Else
+                Me.Adapter.UpdateCommand.Parameters(5).Value = CType(Original_AuftragNr,String)
+            End If
+            Me.Adapter.UpdateCommand.Parameters(6).Value = CType(Original_Status,Short)
+            If (Original_SonstKey Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("Original_SonstKey")
+            Else
+                Me.Adapter.UpdateCommand.Parameters(7).Value = CType(Original_SonstKey,String)
+            End If
+            Me.Adapter.UpdateCommand.Parameters(8).Value = CType(Original_WertID,Integer)
+            Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.UpdateCommand.Connection.State
+            If ((Me.Adapter.UpdateCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                        <> Global.System.Data.ConnectionState.Open) Then
+                Me.Adapter.UpdateCommand.Connection.Open
+            End If
+            Try 
+                Dim returnValue As Integer = Me.Adapter.UpdateCommand.ExecuteNonQuery
+                Return returnValue
+            Finally
+                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                    Me.Adapter.UpdateCommand.Connection.Close
+                End If
+            End Try
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
+        Public Overloads Overridable Function Update(ByVal Wert As String, ByVal Original_AuftragNr As String, ByVal Original_Status As Short, ByVal Original_SonstKey As String, ByVal Original_WertID As Integer) As Integer
+            Return Me.Update(Original_AuftragNr, Original_Status, Original_SonstKey, Original_WertID, Wert, Original_AuftragNr, Original_Status, Original_SonstKey, Original_WertID)
+        End Function
+    End Class
+    
+End Namespace

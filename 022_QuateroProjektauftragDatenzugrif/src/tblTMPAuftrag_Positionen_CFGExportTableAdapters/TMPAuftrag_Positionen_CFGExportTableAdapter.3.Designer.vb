@@ -1,0 +1,801 @@
+Namespace tblTMPAuftrag_Positionen_CFGExportTableAdapters
+    
+    Partial Public Class TMPAuftrag_Positionen_CFGExportTableAdapter
+        Inherits Global.System.ComponentModel.Component
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
+        Public Overloads Overridable Function Update( _
+                    ByVal ProgID As String,  _
+                    ByVal AuftragNr As String,  _
+                    ByVal LfdZaehler As Global.System.Nullable(Of Integer),  _
+                    ByVal LfdNummer As String,  _
+                    ByVal UB As String,  _
+                    ByVal AUSNR As String,  _
+                    ByVal ZZ3 As String,  _
+                    ByVal ZZ4 As String,  _
+                    ByVal MENGE As Global.System.Nullable(Of Double),  _
+                    ByVal EINHEIT As String,  _
+                    ByVal EP As Global.System.Nullable(Of Double),  _
+                    ByVal ZEITANS As String,  _
+                    ByVal EPANTEL1 As Global.System.Nullable(Of Double),  _
+                    ByVal EPANTEL2 As Global.System.Nullable(Of Double),  _
+                    ByVal EPANTEL3 As Global.System.Nullable(Of Double),  _
+                    ByVal EPANTEL4 As Global.System.Nullable(Of Double),  _
+                    ByVal EPANTEL5 As Global.System.Nullable(Of Double),  _
+                    ByVal EPANTEL6 As Global.System.Nullable(Of Double),  _
+                    ByVal GP As Global.System.Nullable(Of Double),  _
+                    ByVal Kurz1 As String,  _
+                    ByVal Kurz2 As String,  _
+                    ByVal Kurz3 As String,  _
+                    ByVal Kurz4 As String,  _
+                    ByVal Kurz5 As String,  _
+                    ByVal Kurz6 As String,  _
+                    ByVal Kurz7 As String,  _
+                    ByVal Kurz8 As String,  _
+                    ByVal Kurz9 As String,  _
+                    ByVal POSART1 As String,  _
+                    ByVal POSART2 As String,  _
+                    ByVal Gruppe As String,  _
+                    ByVal LVGRART As String,  _
+                    ByVal KENNWORT As String,  _
+                    ByVal AUFABDM As Global.System.Nullable(Of Double),  _
+                    ByVal PAUSCH As Global.System.Nullable(Of Double),  _
+                    ByVal Posi As String,  _
+                    ByVal STLNR As String,  _
+                    ByVal VN As String,  _
+                    ByVal KNR1 As String,  _
+                    ByVal KNR2 As String,  _
+                    ByVal KNR3 As String,  _
+                    ByVal KNR4 As String,  _
+                    ByVal KNR5 As String,  _
+                    ByVal KNR6 As String,  _
+                    ByVal KNR7 As String,  _
+                    ByVal KNR8 As String,  _
+                    ByVal KNR9 As String,  _
+                    ByVal POSTYP As String,  _
+                    ByVal POSSTAT As String,  _
+                    ByVal EPAUFGL As Global.System.Nullable(Of Boolean),  _
+                    ByVal ZUSCHLAG As String,  _
+                    ByVal WIEVOR As String,  _
+                    ByVal KZFRMENG As String,  _
+                    ByVal MA As Global.System.Nullable(Of Boolean),  _
+                    ByVal NACHTRKZ As String,  _
+                    ByVal TA As String,  _
+                    ByVal TB As String,  _
+                    ByVal TEXTSYST As String,  _
+                    ByVal AUFABFAK As Global.System.Nullable(Of Double),  _
+                    ByVal AuftragsBearbeitungFelder As String,  _
+                    ByVal HKZ As String,  _
+                    ByVal LohnMinuten As Global.System.Nullable(Of Double),  _
+                    ByVal PreisProLohnMinute As Global.System.Nullable(Of Double),  _
+                    ByVal PreisProStdDurchschnitt As Global.System.Nullable(Of Double),  _
+                    ByVal Gemeinkosten As Global.System.Nullable(Of Double),  _
+                    ByVal LohngebKosten As Global.System.Nullable(Of Double),  _
+                    ByVal ArtikelNummer As String,  _
+                    ByVal BestellNummer As String,  _
+                    ByVal MATCHCODE As String,  _
+                    ByVal Suchwort As String,  _
+                    ByVal MengeAufmass As Global.System.Nullable(Of Double),  _
+                    ByVal VonAufmassBlätter As Global.System.Nullable(Of Boolean),  _
+                    ByVal MengeLieferschein As Global.System.Nullable(Of Double),  _
+                    ByVal VonLieferschein As Global.System.Nullable(Of Boolean),  _
+                    ByVal DataNorm As String,  _
+                    ByVal Multi As Global.System.Nullable(Of Double),  _
+                    ByVal StundenBetrag As Global.System.Nullable(Of Double),  _
+                    ByVal StundenAnzahl As Global.System.Nullable(Of Double),  _
+                    ByVal ProzentZuAbschlag As Global.System.Nullable(Of Double),  _
+                    ByVal Langtext As String,  _
+                    ByVal ArtikelAuswahl As Global.System.Nullable(Of Short),  _
+                    ByVal ZeilenTyp As Global.System.Nullable(Of Short),  _
+                    ByVal VonLfdNr As String,  _
+                    ByVal BisLfdNr As String,  _
+                    ByVal PaketPreis As Global.System.Nullable(Of Double),  _
+                    ByVal PaketPreisMat As Global.System.Nullable(Of Double),  _
+                    ByVal PaketPreisLohn As Global.System.Nullable(Of Double),  _
+                    ByVal PaketMenge As Global.System.Nullable(Of Double),  _
+                    ByVal ZuschlagAufLohnMatBeides As Global.System.Nullable(Of Short),  _
+                    ByVal PreisInfoArt As String,  _
+                    ByVal PreisInfoPreis As Global.System.Nullable(Of Double),  _
+                    ByVal VonLfdZaehler As Global.System.Nullable(Of Integer),  _
+                    ByVal BisLfdZaehler As Global.System.Nullable(Of Integer),  _
+                    ByVal Kennung As Global.System.Nullable(Of Short),  _
+                    ByVal ZuschlagNormAltEvtlKennung As Global.System.Nullable(Of Short),  _
+                    ByVal KennungString As String,  _
+                    ByVal KURZAN As String,  _
+                    ByVal OZ28 As String,  _
+                    ByVal GaebEP As Global.System.Nullable(Of Double),  _
+                    ByVal GaebGB As Global.System.Nullable(Of Double),  _
+                    ByVal Zu_Material As Global.System.Nullable(Of Double),  _
+                    ByVal Zu_Lohn As Global.System.Nullable(Of Double),  _
+                    ByVal OZ As String,  _
+                    ByVal RechnungNummer As String,  _
+                    ByVal Zu_Fremd As Global.System.Nullable(Of Double),  _
+                    ByVal ZuschlagGruppe As String,  _
+                    ByVal AuslösungProStd As Global.System.Nullable(Of Double),  _
+                    ByVal KalkIstOK As Global.System.Nullable(Of Boolean),  _
+                    ByVal Ausblenden As Global.System.Nullable(Of Boolean),  _
+                    ByVal ChildsClosed As Global.System.Nullable(Of Boolean),  _
+                    ByVal ZugangLagerGebucht As String,  _
+                    ByVal AbgangLagerGebucht As String,  _
+                    ByVal GAEB_FrMenge As Global.System.Nullable(Of Boolean),  _
+                    ByVal HatUnterPos As Global.System.Nullable(Of Boolean),  _
+                    ByVal LohnMinutenEigen As Global.System.Nullable(Of Double),  _
+                    ByVal LohnMinutenFremd As Global.System.Nullable(Of Double),  _
+                    ByVal MinutenWahl As String,  _
+                    ByVal Zu_Lohn_EK As Global.System.Nullable(Of Double),  _
+                    ByVal Zu_Material_EK As Global.System.Nullable(Of Double),  _
+                    ByVal Zu_Fremd_EK As Global.System.Nullable(Of Double),  _
+                    ByVal LfdNrTmp As Global.System.Nullable(Of Integer),  _
+                    ByVal TmpFormatZahl As Global.System.Nullable(Of Integer),  _
+                    ByVal LieferMontierenText As String,  _
+                    ByVal Para35Anteil As Global.System.Nullable(Of Double),  _
+                    ByVal KalkManuellNichtOk As Global.System.Nullable(Of Byte),  _
+                    ByVal BruttoPreis As Global.System.Nullable(Of Double),  _
+                    ByVal MWSTID As Byte,  _
+                    ByVal Original_ProgID As String,  _
+                    ByVal Original_ID As Integer,  _
+                    ByVal Original_Zeitmarke() As Byte,  _
+                    ByVal ID As Integer) As Integer
+            If (ProgID Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("ProgID")
+            Else
+                Me.Adapter.UpdateCommand.Parameters(0).Value = CType(ProgID,String)
+            End If
+            If (AuftragNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("AuftragNr")
+            Else
+                Me.Adapter.UpdateCommand.Parameters(1).Value = CType(AuftragNr,String)
+            End If
+            If (LfdZaehler.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(2).Value = CType(LfdZaehler.Value,Integer)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(2).Value = Global.System.DBNull.Value
+            End If
+            If (LfdNummer Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(3).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(3).Value = CType(LfdNummer,String)
+            End If
+            If (UB Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(4).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(4).Value = CType(UB,String)
+            End If
+            If (AUSNR Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(5).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(5).Value = CType(AUSNR,String)
+            End If
+            If (ZZ3 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(6).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(6).Value = CType(ZZ3,String)
+            End If
+            If (ZZ4 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(7).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(7).Value = CType(ZZ4,String)
+            End If
+            If (MENGE.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(8).Value = CType(MENGE.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(8).Value = Global.System.DBNull.Value
+            End If
+            If (EINHEIT Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(9).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(9).Value = CType(EINHEIT,String)
+            End If
+            If (EP.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(10).Value = CType(EP.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(10).Value = Global.System.DBNull.Value
+            End If
+            If (ZEITANS Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(11).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(11).Value = CType(ZEITANS,String)
+            End If
+            If (EPANTEL1.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(12).Value = CType(EPANTEL1.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(12).Value = Global.System.DBNull.Value
+            End If
+            If (EPANTEL2.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(13).Value = CType(EPANTEL2.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(13).Value = Global.System.DBNull.Value
+            End If
+            If (EPANTEL3.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(14).Value = CType(EPANTEL3.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(14).Value = Global.System.DBNull.Value
+            End If
+            If (EPANTEL4.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(15).Value = CType(EPANTEL4.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(15).Value = Global.System.DBNull.Value
+            End If
+            If (EPANTEL5.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(16).Value = CType(EPANTEL5.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(16).Value = Global.System.DBNull.Value
+            End If
+            If (EPANTEL6.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(17).Value = CType(EPANTEL6.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(17).Value = Global.System.DBNull.Value
+            End If
+            If (GP.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(18).Value = CType(GP.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(18).Value = Global.System.DBNull.Value
+            End If
+            If (Kurz1 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(19).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(19).Value = CType(Kurz1,String)
+            End If
+            If (Kurz2 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(20).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(20).Value = CType(Kurz2,String)
+            End If
+            If (Kurz3 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(21).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(21).Value = CType(Kurz3,String)
+            End If
+            If (Kurz4 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(22).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(22).Value = CType(Kurz4,String)
+            End If
+            If (Kurz5 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(23).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(23).Value = CType(Kurz5,String)
+            End If
+            If (Kurz6 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(24).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(24).Value = CType(Kurz6,String)
+            End If
+            If (Kurz7 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(25).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(25).Value = CType(Kurz7,String)
+            End If
+            If (Kurz8 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(26).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(26).Value = CType(Kurz8,String)
+            End If
+            If (Kurz9 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(27).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(27).Value = CType(Kurz9,String)
+            End If
+            If (POSART1 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(28).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(28).Value = CType(POSART1,String)
+            End If
+            If (POSART2 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(29).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(29).Value = CType(POSART2,String)
+            End If
+            If (Gruppe Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(30).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(30).Value = CType(Gruppe,String)
+            End If
+            If (LVGRART Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(31).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(31).Value = CType(LVGRART,String)
+            End If
+            If (KENNWORT Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(32).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(32).Value = CType(KENNWORT,String)
+            End If
+            If (AUFABDM.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(33).Value = CType(AUFABDM.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(33).Value = Global.System.DBNull.Value
+            End If
+            If (PAUSCH.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(34).Value = CType(PAUSCH.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(34).Value = Global.System.DBNull.Value
+            End If
+            If (Posi Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(35).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(35).Value = CType(Posi,String)
+            End If
+            If (STLNR Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(36).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(36).Value = CType(STLNR,String)
+            End If
+            If (VN Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(37).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(37).Value = CType(VN,String)
+            End If
+            If (KNR1 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(38).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(38).Value = CType(KNR1,String)
+            End If
+            If (KNR2 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(39).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(39).Value = CType(KNR2,String)
+            End If
+            If (KNR3 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(40).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(40).Value = CType(KNR3,String)
+            End If
+            If (KNR4 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(41).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(41).Value = CType(KNR4,String)
+            End If
+            If (KNR5 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(42).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(42).Value = CType(KNR5,String)
+            End If
+            If (KNR6 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(43).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(43).Value = CType(KNR6,String)
+            End If
+            If (KNR7 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(44).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(44).Value = CType(KNR7,String)
+            End If
+            If (KNR8 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(45).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(45).Value = CType(KNR8,String)
+            End If
+            If (KNR9 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(46).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(46).Value = CType(KNR9,String)
+            End If
+            If (POSTYP Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(47).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(47).Value = CType(POSTYP,String)
+            End If
+            If (POSSTAT Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(48).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(48).Value = CType(POSSTAT,String)
+            End If
+            If (EPAUFGL.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(49).Value = CType(EPAUFGL.Value,Boolean)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(49).Value = Global.System.DBNull.Value
+            End If
+            If (ZUSCHLAG Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(50).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(50).Value = CType(ZUSCHLAG,String)
+            End If
+            If (WIEVOR Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(51).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(51).Value = CType(WIEVOR,String)
+            End If
+            If (KZFRMENG Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(52).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(52).Value = CType(KZFRMENG,String)
+            End If
+            If (MA.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(53).Value = CType(MA.Value,Boolean)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(53).Value = Global.System.DBNull.Value
+            End If
+            If (NACHTRKZ Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(54).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(54).Value = CType(NACHTRKZ,String)
+            End If
+            If (TA Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(55).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(55).Value = CType(TA,String)
+            End If
+            If (TB Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(56).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(56).Value = CType(TB,String)
+            End If
+            If (TEXTSYST Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(57).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(57).Value = CType(TEXTSYST,String)
+            End If
+            If (AUFABFAK.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(58).Value = CType(AUFABFAK.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(58).Value = Global.System.DBNull.Value
+            End If
+            If (AuftragsBearbeitungFelder Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(59).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(59).Value = CType(AuftragsBearbeitungFelder,String)
+            End If
+            If (HKZ Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(60).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(60).Value = CType(HKZ,String)
+            End If
+            If (LohnMinuten.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(61).Value = CType(LohnMinuten.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(61).Value = Global.System.DBNull.Value
+            End If
+            If (PreisProLohnMinute.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(62).Value = CType(PreisProLohnMinute.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(62).Value = Global.System.DBNull.Value
+            End If
+            If (PreisProStdDurchschnitt.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(63).Value = CType(PreisProStdDurchschnitt.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(63).Value = Global.System.DBNull.Value
+            End If
+            If (Gemeinkosten.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(64).Value = CType(Gemeinkosten.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(64).Value = Global.System.DBNull.Value
+            End If
+            If (LohngebKosten.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(65).Value = CType(LohngebKosten.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(65).Value = Global.System.DBNull.Value
+            End If
+            If (ArtikelNummer Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(66).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(66).Value = CType(ArtikelNummer,String)
+            End If
+            If (BestellNummer Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(67).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(67).Value = CType(BestellNummer,String)
+            End If
+            If (MATCHCODE Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(68).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(68).Value = CType(MATCHCODE,String)
+            End If
+            If (Suchwort Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(69).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(69).Value = CType(Suchwort,String)
+            End If
+            If (MengeAufmass.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(70).Value = CType(MengeAufmass.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(70).Value = Global.System.DBNull.Value
+            End If
+            If (VonAufmassBlätter.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(71).Value = CType(VonAufmassBlätter.Value,Boolean)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(71).Value = Global.System.DBNull.Value
+            End If
+            If (MengeLieferschein.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(72).Value = CType(MengeLieferschein.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(72).Value = Global.System.DBNull.Value
+            End If
+            If (VonLieferschein.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(73).Value = CType(VonLieferschein.Value,Boolean)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(73).Value = Global.System.DBNull.Value
+            End If
+            If (DataNorm Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(74).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(74).Value = CType(DataNorm,String)
+            End If
+            If (Multi.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(75).Value = CType(Multi.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(75).Value = Global.System.DBNull.Value
+            End If
+            If (StundenBetrag.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(76).Value = CType(StundenBetrag.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(76).Value = Global.System.DBNull.Value
+            End If
+            If (StundenAnzahl.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(77).Value = CType(StundenAnzahl.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(77).Value = Global.System.DBNull.Value
+            End If
+            If (ProzentZuAbschlag.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(78).Value = CType(ProzentZuAbschlag.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(78).Value = Global.System.DBNull.Value
+            End If
+            If (Langtext Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(79).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(79).Value = CType(Langtext,String)
+            End If
+            If (ArtikelAuswahl.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(80).Value = CType(ArtikelAuswahl.Value,Short)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(80).Value = Global.System.DBNull.Value
+            End If
+            If (ZeilenTyp.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(81).Value = CType(ZeilenTyp.Value,Short)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(81).Value = Global.System.DBNull.Value
+            End If
+            If (VonLfdNr Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(82).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(82).Value = CType(VonLfdNr,String)
+            End If
+            If (BisLfdNr Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(83).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(83).Value = CType(BisLfdNr,String)
+            End If
+            If (PaketPreis.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(84).Value = CType(PaketPreis.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(84).Value = Global.System.DBNull.Value
+            End If
+            If (PaketPreisMat.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(85).Value = CType(PaketPreisMat.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(85).Value = Global.System.DBNull.Value
+            End If
+            If (PaketPreisLohn.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(86).Value = CType(PaketPreisLohn.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(86).Value = Global.System.DBNull.Value
+            End If
+            If (PaketMenge.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(87).Value = CType(PaketMenge.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(87).Value = Global.System.DBNull.Value
+            End If
+            If (ZuschlagAufLohnMatBeides.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(88).Value = CType(ZuschlagAufLohnMatBeides.Value,Short)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(88).Value = Global.System.DBNull.Value
+            End If
+            If (PreisInfoArt Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(89).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(89).Value = CType(PreisInfoArt,String)
+            End If
+            If (PreisInfoPreis.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(90).Value = CType(PreisInfoPreis.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(90).Value = Global.System.DBNull.Value
+            End If
+            If (VonLfdZaehler.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(91).Value = CType(VonLfdZaehler.Value,Integer)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(91).Value = Global.System.DBNull.Value
+            End If
+            If (BisLfdZaehler.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(92).Value = CType(BisLfdZaehler.Value,Integer)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(92).Value = Global.System.DBNull.Value
+            End If
+            If (Kennung.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(93).Value = CType(Kennung.Value,Short)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(93).Value = Global.System.DBNull.Value
+            End If
+            If (ZuschlagNormAltEvtlKennung.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(94).Value = CType(ZuschlagNormAltEvtlKennung.Value,Short)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(94).Value = Global.System.DBNull.Value
+            End If
+            If (KennungString Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(95).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(95).Value = CType(KennungString,String)
+            End If
+            If (KURZAN Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(96).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(96).Value = CType(KURZAN,String)
+            End If
+            If (OZ28 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(97).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(97).Value = CType(OZ28,String)
+            End If
+            If (GaebEP.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(98).Value = CType(GaebEP.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(98).Value = Global.System.DBNull.Value
+            End If
+            If (GaebGB.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(99).Value = CType(GaebGB.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(99).Value = Global.System.DBNull.Value
+            End If
+            If (Zu_Material.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(100).Value = CType(Zu_Material.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(100).Value = Global.System.DBNull.Value
+            End If
+            If (Zu_Lohn.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(101).Value = CType(Zu_Lohn.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(101).Value = Global.System.DBNull.Value
+            End If
+            If (OZ Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(102).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(102).Value = CType(OZ,String)
+            End If
+            If (RechnungNummer Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(103).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(103).Value = CType(RechnungNummer,String)
+            End If
+            If (Zu_Fremd.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(104).Value = CType(Zu_Fremd.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(104).Value = Global.System.DBNull.Value
+            End If
+            If (ZuschlagGruppe Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(105).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(105).Value = CType(ZuschlagGruppe,String)
+            End If
+            If (AuslösungProStd.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(106).Value = CType(AuslösungProStd.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(106).Value = Global.System.DBNull.Value
+            End If
+            If (KalkIstOK.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(107).Value = CType(KalkIstOK.Value,Boolean)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(107).Value = Global.System.DBNull.Value
+            End If
+            If (Ausblenden.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(108).Value = CType(Ausblenden.Value,Boolean)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(108).Value = Global.System.DBNull.Value
+            End If
+            If (ChildsClosed.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(109).Value = CType(ChildsClosed.Value,Boolean)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(109).Value = Global.System.DBNull.Value
+            End If
+            If (ZugangLagerGebucht Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(110).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(110).Value = CType(ZugangLagerGebucht,String)
+            End If
+            If (AbgangLagerGebucht Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(111).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(111).Value = CType(AbgangLagerGebucht,String)
+            End If
+            If (GAEB_FrMenge.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(112).Value = CType(GAEB_FrMenge.Value,Boolean)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(112).Value = Global.System.DBNull.Value
+            End If
+            If (HatUnterPos.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(113).Value = CType(HatUnterPos.Value,Boolean)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(113).Value = Global.System.DBNull.Value
+            End If
+            If (LohnMinutenEigen.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(114).Value = CType(LohnMinutenEigen.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(114).Value = Global.System.DBNull.Value
+            End If
+            If (LohnMinutenFremd.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(115).Value = CType(LohnMinutenFremd.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(115).Value = Global.System.DBNull.Value
+            End If
+            If (MinutenWahl Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(116).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(116).Value = CType(MinutenWahl,String)
+            End If
+            If (Zu_Lohn_EK.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(117).Value = CType(Zu_Lohn_EK.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(117).Value = Global.System.DBNull.Value
+            End If
+            If (Zu_Material_EK.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(118).Value = CType(Zu_Material_EK.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(118).Value = Global.System.DBNull.Value
+            End If
+            If (Zu_Fremd_EK.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(119).Value = CType(Zu_Fremd_EK.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(119).Value = Global.System.DBNull.Value
+            End If
+            If (LfdNrTmp.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(120).Value = CType(LfdNrTmp.Value,Integer)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(120).Value = Global.System.DBNull.Value
+            End If
+            If (TmpFormatZahl.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(121).Value = CType(TmpFormatZahl.Value,Integer)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(121).Value = Global.System.DBNull.Value
+            End If
+            If (LieferMontierenText Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(122).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(122).Value = CType(LieferMontierenText,String)
+            End If
+            If (Para35Anteil.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(123).Value = CType(Para35Anteil.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(123).Value = Global.System.DBNull.Value
+            End If
+            If (KalkManuellNichtOk.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(124).Value = CType(KalkManuellNichtOk.Value,Byte)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(124).Value = Global.System.DBNull.Value
+            End If
+            If (BruttoPreis.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(125).Value = CType(BruttoPreis.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(125).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(126).Value = CType(MWSTID,Byte)
+            If (Original_ProgID Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("Original_ProgID")
+            Else
+                Me.Adapter.UpdateCommand.Parameters(127).Value = CType(Original_ProgID,String)
+            End If
+            Me.Adapter.UpdateCommand.Parameters(128).Value = CType(Original_ID,Integer)
+            If (Original_Zeitmarke Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("Original_Zeitmarke")
+            Else
+                Me.Adapter.UpdateCommand.Parameters(129).Value = CType(Original_Zeitmarke,Byte())
+            End If
+            Me.Adapter.UpdateCommand.Parameters(130).Value = CType(ID,Integer)
+            Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.UpdateCommand.Connection.State
+            If ((Me.Adapter.UpdateCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                        <> Global.System.Data.ConnectionState.Open) Then
+                Me.Adapter.UpdateCommand.Connection.Open
+            End If
+            Try
+                Dim returnValue As Integer = Me.Adapter.UpdateCommand.ExecuteNonQuery
+                Return returnValue
+            Finally
+                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                    Me.Adapter.UpdateCommand.Connection.Close
+                End If
+            End Try
+        End Function
+    End Class
+    
+End Namespace

@@ -1,0 +1,2 @@
+Partial Public Class tblArtikel_KundenReservierung
+End Class

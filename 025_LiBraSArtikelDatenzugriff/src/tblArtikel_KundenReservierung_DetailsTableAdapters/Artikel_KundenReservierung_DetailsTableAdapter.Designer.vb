@@ -1,0 +1,1070 @@
+Option Strict Off
+Option Explicit On
+
+Namespace tblArtikel_KundenReservierung_DetailsTableAdapters
+    
+    '''<summary>
+    '''Represents the connection and commands used to retrieve and save data.
+    '''</summary>
+    <Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     Global.System.ComponentModel.ToolboxItem(true),  _
+     Global.System.ComponentModel.DataObjectAttribute(true),  _
+     Global.System.ComponentModel.DesignerAttribute("Microsoft.VSDesigner.DataSource.Design.TableAdapterDesigner, Microsoft.VSDesigner"& _ 
+        ", Version=10.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+    Partial Public Class Artikel_KundenReservierung_DetailsTableAdapter
+        Inherits Global.System.ComponentModel.Component
+        
+        Private WithEvents _adapter As Global.System.Data.SqlClient.SqlDataAdapter
+        
+        Private _connection As Global.System.Data.SqlClient.SqlConnection
+        
+        Private _transaction As Global.System.Data.SqlClient.SqlTransaction
+        
+        Private _commandCollection() As Global.System.Data.SqlClient.SqlCommand
+        
+        Private _clearBeforeFill As Boolean
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.ClearBeforeFill = true
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
+        Protected Friend ReadOnly Property Adapter() As Global.System.Data.SqlClient.SqlDataAdapter
+            Get
+                If (Me._adapter Is Nothing) Then
+                    Me.InitAdapter
+                End If
+                Return Me._adapter
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
+        Friend Property Connection() As Global.System.Data.SqlClient.SqlConnection
+            Get
+                If (Me._connection Is Nothing) Then
+                    Me.InitConnection
+                End If
+                Return Me._connection
+            End Get
+            Set
+                Me._connection = value
+                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
+                    Me.Adapter.InsertCommand.Connection = value
+                End If
+                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
+                    Me.Adapter.DeleteCommand.Connection = value
+                End If
+                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
+                    Me.Adapter.UpdateCommand.Connection = value
+                End If
+                Dim i As Integer = 0
+                Do While (i < Me.CommandCollection.Length)
+                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
+                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
+                    End If
+                    i = (i + 1)
+                Loop
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
+        Friend Property Transaction() As Global.System.Data.SqlClient.SqlTransaction
+            Get
+                Return Me._transaction
+            End Get
+            Set
+                Me._transaction = value
+                Dim i As Integer = 0
+                Do While (i < Me.CommandCollection.Length)
+                    Me.CommandCollection(i).Transaction = Me._transaction
+                    i = (i + 1)
+                Loop
+                If ((Not (Me.Adapter) Is Nothing)  _
+                            AndAlso (Not (Me.Adapter.DeleteCommand) Is Nothing)) Then
+                    Me.Adapter.DeleteCommand.Transaction = Me._transaction
+                End If
+                If ((Not (Me.Adapter) Is Nothing)  _
+                            AndAlso (Not (Me.Adapter.InsertCommand) Is Nothing)) Then
+                    Me.Adapter.InsertCommand.Transaction = Me._transaction
+                End If
+                If ((Not (Me.Adapter) Is Nothing)  _
+                            AndAlso (Not (Me.Adapter.UpdateCommand) Is Nothing)) Then
+                    Me.Adapter.UpdateCommand.Transaction = Me._transaction
+                End If
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
+        Protected ReadOnly Property CommandCollection() As Global.System.Data.SqlClient.SqlCommand()
+            Get
+                If (Me._commandCollection Is Nothing) Then
+                    Me.InitCommandCollection
+                End If
+                Return Me._commandCollection
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
+        Public Property ClearBeforeFill() As Boolean
+            Get
+                Return Me._clearBeforeFill
+            End Get
+            Set
+                Me._clearBeforeFill = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
+        Private Sub InitAdapter()
+            Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter()
+            Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
+            tableMapping.SourceTable = "Table"
+            tableMapping.DataSetTable = "Artikel_KundenReservierung_Details"
+            tableMapping.ColumnMappings.Add("VorgangNr", "VorgangNr")
+            tableMapping.ColumnMappings.Add("LfdNr", "LfdNr")
+            tableMapping.ColumnMappings.Add("ArtikelIdent", "ArtikelIdent")
+            tableMapping.ColumnMappings.Add("MengeBestellt", "MengeBestellt")
+            tableMapping.ColumnMappings.Add("MengeZugewiesen", "MengeZugewiesen")
+            tableMapping.ColumnMappings.Add("Best_VorgangNr", "Best_VorgangNr")
+            tableMapping.ColumnMappings.Add("Best_WE_VorgangNr", "Best_WE_VorgangNr")
+            tableMapping.ColumnMappings.Add("Best_LfdNr", "Best_LfdNr")
+            tableMapping.ColumnMappings.Add("VK", "VK")
+            tableMapping.ColumnMappings.Add("vormerken", "vormerken")
+            tableMapping.ColumnMappings.Add("VerlagBest", "VerlagBest")
+            tableMapping.ColumnMappings.Add("BestAbt_Bemerkung", "BestAbt_Bemerkung")
+            tableMapping.ColumnMappings.Add("MengeAusLagerGebucht", "MengeAusLagerGebucht")
+            tableMapping.ColumnMappings.Add("LagerBuchungsDatum", "LagerBuchungsDatum")
+            tableMapping.ColumnMappings.Add("Bemerkung", "Bemerkung")
+            tableMapping.ColumnMappings.Add("MengeUrsprünglichBestellt", "MengeUrsprünglichBestellt")
+            tableMapping.ColumnMappings.Add("ZugewiesenDatum", "ZugewiesenDatum")
+            tableMapping.ColumnMappings.Add("RückgabeMenge", "RückgabeMenge")
+            Me._adapter.TableMappings.Add(tableMapping)
+            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
+            Me._adapter.DeleteCommand.Connection = Me.Connection
+            Me._adapter.DeleteCommand.CommandText = "DELETE FROM [Artikel_KundenReservierung_Details] WHERE (([VorgangNr] = @Original_"& _ 
+                "VorgangNr) AND ([LfdNr] = @Original_LfdNr) AND ((@IsNull_ArtikelIdent = 1 AND ["& _ 
+                "ArtikelIdent] IS NULL) OR ([ArtikelIdent] = @Original_ArtikelIdent)) AND ((@IsNu"& _ 
+                "ll_MengeBestellt = 1 AND [MengeBestellt] IS NULL) OR ([MengeBestellt] = @Origina"& _ 
+                "l_MengeBestellt)) AND ((@IsNull_MengeZugewiesen = 1 AND [MengeZugewiesen] IS NUL"& _ 
+                "L) OR ([MengeZugewiesen] = @Original_MengeZugewiesen)) AND ((@IsNull_Best_Vorgan"& _ 
+                "gNr = 1 AND [Best_VorgangNr] IS NULL) OR ([Best_VorgangNr] = @Original_Best_Vorg"& _ 
+                "angNr)) AND ((@IsNull_Best_WE_VorgangNr = 1 AND [Best_WE_VorgangNr] IS NULL) OR "& _ 
+                "([Best_WE_VorgangNr] = @Original_Best_WE_VorgangNr)) AND ((@IsNull_Best_LfdNr = "& _ 
+                "1 AND [Best_LfdNr] IS NULL) OR ([Best_LfdNr] = @Original_Best_LfdNr)) AND ((@IsN"& _ 
+                "ull_VK = 1 AND [VK] IS NULL) OR ([VK] = @Original_VK)) AND ([vormerken] = @Origi"& _ 
+                "nal_vormerken) AND ([VerlagBest] = @Original_VerlagBest) AND ((@IsNull_MengeAusL"& _ 
+                "agerGebucht = 1 AND [MengeAusLagerGebucht] IS NULL) OR ([MengeAusLagerGebucht] ="& _ 
+                " @Original_MengeAusLagerGebucht)) AND ((@IsNull_LagerBuchungsDatum = 1 AND [Lage"& _ 
+                "rBuchungsDatum] IS NULL) OR ([LagerBuchungsDatum] = @Original_LagerBuchungsDatum"& _ 
+                ")) AND ((@IsNull_Bemerkung = 1 AND [Bemerkung] IS NULL) OR ([Bemerkung] = @Origi"& _ 
+                "nal_Bemerkung)) AND ((@IsNull_MengeUrsprünglichBestellt = 1 AND [MengeUrsprüngli"& _ 
+                "chBestellt] IS NULL) OR ([MengeUrsprünglichBestellt] = @Original_MengeUrsprüngli"& _ 
+                "chBestellt)) AND ((@IsNull_ZugewiesenDatum = 1 AND [ZugewiesenDatum] IS NULL) OR"& _ 
+                " ([ZugewiesenDatum] = @Original_ZugewiesenDatum)) AND ([RückgabeMenge] = @Origin"& _ 
+                "al_RückgabeMenge))"
+            Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_VorgangNr", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "VorgangNr", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_LfdNr", Global.System.Data.SqlDbType.SmallInt, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LfdNr", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_ArtikelIdent", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ArtikelIdent", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_ArtikelIdent", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ArtikelIdent", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_MengeBestellt", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeBestellt", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_MengeBestellt", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeBestellt", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_MengeZugewiesen", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeZugewiesen", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_MengeZugewiesen", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeZugewiesen", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Best_VorgangNr", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_VorgangNr", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Best_VorgangNr", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_VorgangNr", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Best_WE_VorgangNr", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_WE_VorgangNr", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Best_WE_VorgangNr", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_WE_VorgangNr", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Best_LfdNr", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_LfdNr", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Best_LfdNr", Global.System.Data.SqlDbType.SmallInt, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_LfdNr", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_VK", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "VK", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_VK", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "VK", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_vormerken", Global.System.Data.SqlDbType.Bit, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "vormerken", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_VerlagBest", Global.System.Data.SqlDbType.Bit, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "VerlagBest", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_MengeAusLagerGebucht", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeAusLagerGebucht", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_MengeAusLagerGebucht", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeAusLagerGebucht", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_LagerBuchungsDatum", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LagerBuchungsDatum", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_LagerBuchungsDatum", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LagerBuchungsDatum", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Bemerkung", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Bemerkung", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Bemerkung", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Bemerkung", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_MengeUrsprünglichBestellt", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeUrsprünglichBestellt", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_MengeUrsprünglichBestellt", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeUrsprünglichBestellt", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_ZugewiesenDatum", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ZugewiesenDatum", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_ZugewiesenDatum", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ZugewiesenDatum", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_RückgabeMenge", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "RückgabeMenge", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand()
+            Me._adapter.InsertCommand.Connection = Me.Connection
+            Me._adapter.InsertCommand.CommandText = "INSERT INTO [Artikel_KundenReservierung_Details] ([VorgangNr], [LfdNr], [ArtikelId"& _ 
+                "ent], [MengeBestellt], [MengeZugewiesen], [Best_VorgangNr], [Best_WE_VorgangNr],"& _ 
+                " [Best_LfdNr], [VK], [vormerken], [VerlagBest], [BestAbt_Bemerkung], [MengeAusLa"& _ 
+                "gerGebucht], [LagerBuchungsDatum], [Bemerkung], [MengeUrsprünglichBestellt], [Zu"& _ 
+                "gewiesenDatum], [RückgabeMenge]) VALUES (@VorgangNr, @LfdNr, @ArtikelIdent, @Men"& _ 
+                "geBestellt, @MengeZugewiesen, @Best_VorgangNr, @Best_WE_VorgangNr, @Best_LfdNr, "& _ 
+                "@VK, @vormerken, @VerlagBest, @BestAbt_Bemerkung, @MengeAusLagerGebucht, @LagerB"& _ 
+                "uchungsDatum, @Bemerkung, @MengeUrsprünglichBestellt, @ZugewiesenDatum, @Rückgab"& _ 
+                "eMenge);"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"SELECT VorgangNr, LfdNr, ArtikelIdent, MengeBestellt, MengeZugewiesen, Best_VorgangNr, Best_WE_VorgangNr, Best_LfdNr, VK, vormerken, VerlagBest, BestAbt_Bemerkung,"& _ 
+                " MengeAusLagerGebucht, LagerBuchungsDatum, Bemerkung, MengeUrsprünglichBestellt,"& _ 
+                " ZugewiesenDatum, RückgabeMenge FROM Artikel_KundenReservierung_Details WHERE (L"& _ 
+                "fdNr = @LfdNr) AND (VorgangNr = @VorgangNr)"
+            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@VorgangNr", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "VorgangNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LfdNr", Global.System.Data.SqlDbType.SmallInt, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LfdNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ArtikelIdent", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ArtikelIdent", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@MengeBestellt", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeBestellt", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@MengeZugewiesen", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeZugewiesen", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Best_VorgangNr", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_VorgangNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Best_WE_VorgangNr", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_WE_VorgangNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Best_LfdNr", Global.System.Data.SqlDbType.SmallInt, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_LfdNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@VK", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "VK", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@vormerken", Global.System.Data.SqlDbType.Bit, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "vormerken", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@VerlagBest", Global.System.Data.SqlDbType.Bit, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "VerlagBest", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BestAbt_Bemerkung", Global.System.Data.SqlDbType.Text, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "BestAbt_Bemerkung", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@MengeAusLagerGebucht", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeAusLagerGebucht", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LagerBuchungsDatum", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LagerBuchungsDatum", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Bemerkung", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Bemerkung", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@MengeUrsprünglichBestellt", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeUrsprünglichBestellt", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ZugewiesenDatum", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ZugewiesenDatum", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RückgabeMenge", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "RückgabeMenge", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
+            Me._adapter.UpdateCommand.Connection = Me.Connection
+            Me._adapter.UpdateCommand.CommandText = "UPDATE [Artikel_KundenReservierung_Details] SET [VorgangNr] = @VorgangNr, [LfdNr]"& _ 
+                " = @LfdNr, [ArtikelIdent] = @ArtikelIdent, [MengeBestellt] = @MengeBestellt, [Me"& _ 
+                "ngeZugewiesen] = @MengeZugewiesen, [Best_VorgangNr] = @Best_VorgangNr, [Best_WE_"& _ 
+                "VorgangNr] = @Best_WE_VorgangNr, [Best_LfdNr] = @Best_LfdNr, [VK] = @VK, [vormer"& _ 
+                "ken] = @vormerken, [VerlagBest] = @VerlagBest, [BestAbt_Bemerkung] = @BestAbt_Be"& _ 
+                "merkung, [MengeAusLagerGebucht] = @MengeAusLagerGebucht, [LagerBuchungsDatum] = "& _ 
+                "@LagerBuchungsDatum, [Bemerkung] = @Bemerkung, [MengeUrsprünglichBestellt] = @Me"& _ 
+                "ngeUrsprünglichBestellt, [ZugewiesenDatum] = @ZugewiesenDatum, [RückgabeMenge] ="& _ 
+                " @RückgabeMenge WHERE (([VorgangNr] = @Original_VorgangNr) AND ([LfdNr] = @Origin"& _ 
+                "al_LfdNr) AND ((@IsNull_ArtikelIdent = 1 AND [ArtikelIdent] IS NULL) OR ([Artike"& _ 
+                "lIdent] = @Original_ArtikelIdent)) AND ((@IsNull_MengeBestellt = 1 AND [MengeBes"& _ 
+                "tellt] IS NULL) OR ([MengeBestellt] = @Original_MengeBestellt)) AND ((@IsNull_Me"& _ 
+                "ngeZugewiesen = 1 AND [MengeZugewiesen] IS NULL) OR ([MengeZugewiesen] = @Origin"& _ 
+                "al_MengeZugewiesen)) AND ((@IsNull_Best_VorgangNr = 1 AND [Best_VorgangNr] IS NU"& _ 
+                "LL) OR ([Best_VorgangNr] = @Original_Best_VorgangNr)) AND ((@IsNull_Best_WE_Vorg"& _ 
+                "angNr = 1 AND [Best_WE_VorgangNr] IS NULL) OR ([Best_WE_VorgangNr] = @Original_B"& _ 
+                "est_WE_VorgangNr)) AND ((@IsNull_Best_LfdNr = 1 AND [Best_LfdNr] IS NULL) OR ([B"& _ 
+                "est_LfdNr] = @Original_Best_LfdNr)) AND ((@IsNull_VK = 1 AND [VK] IS NULL) OR (["& _ 
+                "VK] = @Original_VK)) AND ([vormerken] = @Original_vormerken) AND ([VerlagBest] ="& _ 
+                " @Original_VerlagBest) AND ((@IsNull_MengeAusLagerGebucht = 1 AND [MengeAusLager"& _ 
+                "Gebucht] IS NULL) OR ([MengeAusLagerGebucht] = @Original_MengeAusLagerGebucht)) "& _ 
+                "AND ((@IsNull_LagerBuchungsDatum = 1 AND [LagerBuchungsDatum] IS NULL) OR ([Lage"& _ 
+                "rBuchungsDatum] = @Original_LagerBuchungsDatum)) AND ((@IsNull_Bemerkung = 1 AND"& _ 
+                " [Bemerkung] IS NULL) OR ([Bemerkung] = @Original_Bemerkung)) AND ((@IsNull_Meng"& _ 
+                "eUrsprünglichBestellt = 1 AND [MengeUrsprünglichBestellt] IS NULL) OR ([MengeUrs"& _ 
+                "prünglichBestellt] = @Original_MengeUrsprünglichBestellt)) AND ((@IsNull_Zugewie"& _ 
+                "senDatum = 1 AND [ZugewiesenDatum] IS NULL) OR ([ZugewiesenDatum] = @Original_Zu"& _ 
+                "gewiesenDatum)) AND ([RückgabeMenge] = @Original_RückgabeMenge));"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"SELECT VorgangNr, LfdNr"& _ 
+                ", ArtikelIdent, MengeBestellt, MengeZugewiesen, Best_VorgangNr, Best_WE_VorgangN"& _ 
+                "r, Best_LfdNr, VK, vormerken, VerlagBest, BestAbt_Bemerkung, MengeAusLagerGebuch"& _ 
+                "t, LagerBuchungsDatum, Bemerkung, MengeUrsprünglichBestellt, ZugewiesenDatum, Rü"& _ 
+                "ckgabeMenge FROM Artikel_KundenReservierung_Details WHERE (LfdNr = @LfdNr) AND ("& _ 
+                "VorgangNr = @VorgangNr)"
+            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@VorgangNr", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "VorgangNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LfdNr", Global.System.Data.SqlDbType.SmallInt, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LfdNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ArtikelIdent", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ArtikelIdent", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@MengeBestellt", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeBestellt", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@MengeZugewiesen", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeZugewiesen", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Best_VorgangNr", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_VorgangNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Best_WE_VorgangNr", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_WE_VorgangNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Best_LfdNr", Global.System.Data.SqlDbType.SmallInt, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_LfdNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@VK", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "VK", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@vormerken", Global.System.Data.SqlDbType.Bit, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "vormerken", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@VerlagBest", Global.System.Data.SqlDbType.Bit, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "VerlagBest", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BestAbt_Bemerkung", Global.System.Data.SqlDbType.Text, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "BestAbt_Bemerkung", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@MengeAusLagerGebucht", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeAusLagerGebucht", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LagerBuchungsDatum", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LagerBuchungsDatum", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Bemerkung", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Bemerkung", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@MengeUrsprünglichBestellt", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeUrsprünglichBestellt", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@ZugewiesenDatum", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ZugewiesenDatum", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@RückgabeMenge", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "RückgabeMenge", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_VorgangNr", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "VorgangNr", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_LfdNr", Global.System.Data.SqlDbType.SmallInt, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LfdNr", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_ArtikelIdent", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ArtikelIdent", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_ArtikelIdent", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ArtikelIdent", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_MengeBestellt", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeBestellt", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_MengeBestellt", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeBestellt", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_MengeZugewiesen", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeZugewiesen", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_MengeZugewiesen", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeZugewiesen", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Best_VorgangNr", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_VorgangNr", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Best_VorgangNr", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_VorgangNr", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Best_WE_VorgangNr", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_WE_VorgangNr", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Best_WE_VorgangNr", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_WE_VorgangNr", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Best_LfdNr", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_LfdNr", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Best_LfdNr", Global.System.Data.SqlDbType.SmallInt, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_LfdNr", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_VK", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "VK", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_VK", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "VK", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_vormerken", Global.System.Data.SqlDbType.Bit, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "vormerken", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_VerlagBest", Global.System.Data.SqlDbType.Bit, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "VerlagBest", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_MengeAusLagerGebucht", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeAusLagerGebucht", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_MengeAusLagerGebucht", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeAusLagerGebucht", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_LagerBuchungsDatum", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LagerBuchungsDatum", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_LagerBuchungsDatum", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "LagerBuchungsDatum", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Bemerkung", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Bemerkung", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Bemerkung", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Bemerkung", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_MengeUrsprünglichBestellt", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeUrsprünglichBestellt", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_MengeUrsprünglichBestellt", Global.System.Data.SqlDbType.Float, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeUrsprünglichBestellt", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_ZugewiesenDatum", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ZugewiesenDatum", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_ZugewiesenDatum", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "ZugewiesenDatum", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_RückgabeMenge", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "RückgabeMenge", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
+        Private Sub InitConnection()
+            Me._connection = New Global.System.Data.SqlClient.SqlConnection()
+            Me._connection.ConnectionString = My.MySettings.Default.LiBraSVVAConnectionString
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
+        Private Sub InitCommandCollection()
+            Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand(6) {}
+            Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
+            Me._commandCollection(0).Connection = Me.Connection
+            Me._commandCollection(0).CommandText = "SELECT VorgangNr, LfdNr, ArtikelIdent, MengeBestellt, MengeZugewiesen, Best_Vorga"& _ 
+                "ngNr, Best_WE_VorgangNr, Best_LfdNr, VK, vormerken, VerlagBest, BestAbt_Bemerkun"& _ 
+                "g, MengeAusLagerGebucht, "&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"             LagerBuchungsDatum, Bemerkung, MengeUrsprünglichBestellt, ZugewiesenDatum, Rü"& _ 
+                "ckgabeMenge"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"FROM   Artikel_KundenReservierung_Details"
+            Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(1) = New Global.System.Data.SqlClient.SqlCommand()
+            Me._commandCollection(1).Connection = Me.Connection
+            Me._commandCollection(1).CommandText = "SELECT VorgangNr, LfdNr, ArtikelIdent, MengeBestellt, MengeZugewiesen, Best_Vorga"& _ 
+                "ngNr, Best_WE_VorgangNr, Best_LfdNr, VK, vormerken, VerlagBest, BestAbt_Bemerkun"& _ 
+                "g, MengeAusLagerGebucht, LagerBuchungsDatum, Bemerkung, MengeUrsprünglichBestell"& _ 
+                "t, ZugewiesenDatum,RückgabeMenge FROM dbo.Artikel_KundenReservierung_Details"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"WHERE B"& _ 
+                "est_VorgangNr=@BestVorgangNr ORDER BY LfdNr"
+            Me._commandCollection(1).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(1).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@BestVorgangNr", Global.System.Data.SqlDbType.Int, 4, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_VorgangNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(2) = New Global.System.Data.SqlClient.SqlCommand()
+            Me._commandCollection(2).Connection = Me.Connection
+            Me._commandCollection(2).CommandText = "SELECT VorgangNr, LfdNr, ArtikelIdent, MengeBestellt, MengeZugewiesen, Best_Vorga"& _ 
+                "ngNr, Best_WE_VorgangNr, Best_LfdNr, VK, vormerken, VerlagBest, BestAbt_Bemerkun"& _ 
+                "g, MengeAusLagerGebucht, "&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"             LagerBuchungsDatum, Bemerkung, MengeUrsprünglichBestellt, ZugewiesenDatum, Rü"& _ 
+                "ckgabeMenge"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"FROM   Artikel_KundenReservierung_Details"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"WHERE B"& _ 
+                "est_VorgangNr=@Best_VorgangNr AND Best_LfdNr=@Best_LfdNr"
+            Me._commandCollection(2).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(2).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Best_VorgangNr", Global.System.Data.SqlDbType.Int, 4, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_VorgangNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(2).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Best_LfdNr", Global.System.Data.SqlDbType.SmallInt, 2, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_LfdNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(3) = New Global.System.Data.SqlClient.SqlCommand()
+            Me._commandCollection(3).Connection = Me.Connection
+            Me._commandCollection(3).CommandText = "SELECT ArtikelIdent, Bemerkung, BestAbt_Bemerkung, Best_LfdNr, Best_VorgangNr, Be"& _ 
+                "st_WE_VorgangNr, LagerBuchungsDatum, LfdNr, MengeAusLagerGebucht, MengeBestellt,"& _ 
+                " MengeUrsprünglichBestellt, MengeZugewiesen, RückgabeMenge, VK, VerlagBest, Vorga"& _ 
+                "ngNr, ZugewiesenDatum, vormerken FROM Artikel_KundenReservierung_Details WHERE ("& _ 
+                "VorgangNr = @VorgangNr)"
+            Me._commandCollection(3).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(3).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@VorgangNr", Global.System.Data.SqlDbType.VarChar, 8, Global.System.Data.ParameterDirection.Input, 0, 0, "VorgangNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(4) = New Global.System.Data.SqlClient.SqlCommand()
+            Me._commandCollection(4).Connection = Me.Connection
+            Me._commandCollection(4).CommandText = "SELECT SUM(MengeBestellt) AS SumMengeBestellt FROM Artikel_KundenReservierung_Det"& _ 
+                "ails WHERE Artikelident=@Artikelident"
+            Me._commandCollection(4).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(4).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Artikelident", Global.System.Data.SqlDbType.Int, 4, Global.System.Data.ParameterDirection.Input, 0, 0, "ArtikelIdent", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(5) = New Global.System.Data.SqlClient.SqlCommand()
+            Me._commandCollection(5).Connection = Me.Connection
+            Me._commandCollection(5).CommandText = "SELECT SUM(MengeZugewiesen) AS SumMengeZugewiesen FROM Artikel_KundenReservierung"& _ 
+                "_Details WHERE Artikelident=@Artikelident"
+            Me._commandCollection(5).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(5).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Artikelident", Global.System.Data.SqlDbType.Int, 4, Global.System.Data.ParameterDirection.Input, 0, 0, "ArtikelIdent", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(6) = New Global.System.Data.SqlClient.SqlCommand()
+            Me._commandCollection(6).Connection = Me.Connection
+            Me._commandCollection(6).CommandText = "UPDATE [Artikel_KundenReservierung_Details] SET [MengeBestellt] = @MengeBestellt,"& _ 
+                " [Best_VorgangNr] = @Best_VorgangNr, [Best_LfdNr] = @Best_LfdNr WHERE ([VorgangN"& _ 
+                "r] = @VorgangNr) AND ([LfdNr] = @LfdNr);"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"SELECT VorgangNr, LfdNr, ArtikelIdent, MengeBestellt, MengeZu"& _ 
+                "gewiesen, Best_VorgangNr, Best_WE_VorgangNr, Best_LfdNr, VK, vormerken, VerlagBe"& _ 
+                "st, BestAbt_Bemerkung, MengeAusLagerGebucht, LagerBuchungsDatum, Bemerkung, Menge"& _ 
+                "UrsprünglichBestellt, ZugewiesenDatum, RückgabeMenge FROM Artikel_KundenReservie"& _ 
+                "rung_Details WHERE (LfdNr = @LfdNr) AND (VorgangNr = @VorgangNr)"
+            Me._commandCollection(6).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(6).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@MengeBestellt", Global.System.Data.SqlDbType.Float, 8, Global.System.Data.ParameterDirection.Input, 0, 0, "MengeBestellt", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(6).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Best_VorgangNr", Global.System.Data.SqlDbType.Int, 4, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_VorgangNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(6).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Best_LfdNr", Global.System.Data.SqlDbType.SmallInt, 2, Global.System.Data.ParameterDirection.Input, 0, 0, "Best_LfdNr", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(6).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@VorgangNr", Global.System.Data.SqlDbType.VarChar, 8, Global.System.Data.ParameterDirection.Input, 0, 0, "VorgangNr", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+            Me._commandCollection(6).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@LfdNr", Global.System.Data.SqlDbType.SmallInt, 2, Global.System.Data.ParameterDirection.Input, 0, 0, "LfdNr", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
+        Public Overloads Overridable Function Fill(ByVal dataTable As tblArtikel_KundenReservierung_Details.Artikel_KundenReservierung_DetailsDataTable) As Integer
+            Me.Adapter.SelectCommand = Me.CommandCollection(0)
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
+            Return returnValue
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
+        Public Overloads Overridable Function GetData() As tblArtikel_KundenReservierung_Details.Artikel_KundenReservierung_DetailsDataTable
+            Me.Adapter.SelectCommand = Me.CommandCollection(0)
+            Dim dataTable As tblArtikel_KundenReservierung_Details.Artikel_KundenReservierung_DetailsDataTable = New tblArtikel_KundenReservierung_Details.Artikel_KundenReservierung_DetailsDataTable()
+            Me.Adapter.Fill(dataTable)
+            Return dataTable
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, false)>  _
+        Public Overloads Overridable Function FillByBestVorgangNr(ByVal dataTable As tblArtikel_KundenReservierung_Details.Artikel_KundenReservierung_DetailsDataTable, ByVal BestVorgangNr As Global.System.Nullable(Of Integer)) As Integer
+            Me.Adapter.SelectCommand = Me.CommandCollection(1)
+            If (BestVorgangNr.HasValue = true) Then
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(BestVorgangNr.Value,Integer)
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = Global.System.DBNull.Value
+            End If
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
+            Return returnValue
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
+        Public Overloads Overridable Function GetDataByBestVorgangNr(ByVal BestVorgangNr As Global.System.Nullable(Of Integer)) As tblArtikel_KundenReservierung_Details.Artikel_KundenReservierung_DetailsDataTable
+            Me.Adapter.SelectCommand = Me.CommandCollection(1)
+            If (BestVorgangNr.HasValue = true) Then
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(BestVorgangNr.Value,Integer)
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = Global.System.DBNull.Value
+            End If
+            Dim dataTable As tblArtikel_KundenReservierung_Details.Artikel_KundenReservierung_DetailsDataTable = New tblArtikel_KundenReservierung_Details.Artikel_KundenReservierung_DetailsDataTable()
+            Me.Adapter.Fill(dataTable)
+            Return dataTable
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, false)>  _
+        Public Overloads Overridable Function FillByBestVorgangNr_LfdNr(ByVal dataTable As tblArtikel_KundenReservierung_Details.Artikel_KundenReservierung_DetailsDataTable, ByVal Best_VorgangNr As Global.System.Nullable(Of Integer), ByVal Best_LfdNr As Global.System.Nullable(Of Short)) As Integer
+            Me.Adapter.SelectCommand = Me.CommandCollection(2)
+            If (Best_VorgangNr.HasValue = true) Then
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(Best_VorgangNr.Value,Integer)
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = Global.System.DBNull.Value
+            End If
+            If (Best_LfdNr.HasValue = true) Then
+                Me.Adapter.SelectCommand.Parameters(1).Value = CType(Best_LfdNr.Value,Short)
+            Else
+                Me.Adapter.SelectCommand.Parameters(1).Value = Global.System.DBNull.Value
+            End If
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
+            Return returnValue
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
+        Public Overloads Overridable Function GetDataByBestVorgangNr_LfdNr(ByVal Best_VorgangNr As Global.System.Nullable(Of Integer), ByVal Best_LfdNr As Global.System.Nullable(Of Short)) As tblArtikel_KundenReservierung_Details.Artikel_KundenReservierung_DetailsDataTable
+            Me.Adapter.SelectCommand = Me.CommandCollection(2)
+            If (Best_VorgangNr.HasValue = true) Then
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(Best_VorgangNr.Value,Integer)
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = Global.System.DBNull.Value
+            End If
+            If (Best_LfdNr.HasValue = true) Then
+                Me.Adapter.SelectCommand.Parameters(1).Value = CType(Best_LfdNr.Value,Short)
+            Else
+                Me.Adapter.SelectCommand.Parameters(1).Value = Global.System.DBNull.Value
+            End If
+            Dim dataTable As tblArtikel_KundenReservierung_Details.Artikel_KundenReservierung_DetailsDataTable = New tblArtikel_KundenReservierung_Details.Artikel_KundenReservierung_DetailsDataTable()
+            Me.Adapter.Fill(dataTable)
+            Return dataTable
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, false)>  _
+        Public Overloads Overridable Function FillByVorgangNr(ByVal dataTable As tblArtikel_KundenReservierung_Details.Artikel_KundenReservierung_DetailsDataTable, ByVal VorgangNr As String) As Integer
+            Me.Adapter.SelectCommand = Me.CommandCollection(3)
+            If (VorgangNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("VorgangNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(VorgangNr,String)
+            End If
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
+            Return returnValue
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
+        Public Overloads Overridable Function GetDataByVorgangNr(ByVal VorgangNr As String) As tblArtikel_KundenReservierung_Details.Artikel_KundenReservierung_DetailsDataTable
+            Me.Adapter.SelectCommand = Me.CommandCollection(3)
+            If (VorgangNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("VorgangNr")
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(VorgangNr,String)
+            End If
+            Dim dataTable As tblArtikel_KundenReservierung_Details.Artikel_KundenReservierung_DetailsDataTable = New tblArtikel_KundenReservierung_Details.Artikel_KundenReservierung_DetailsDataTable()
+            Me.Adapter.Fill(dataTable)
+            Return dataTable
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+        Public Overloads Overridable Function Update(ByVal dataTable As tblArtikel_KundenReservierung_Details.Artikel_KundenReservierung_DetailsDataTable) As Integer
+            Return Me.Adapter.Update(dataTable)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+        Public Overloads Overridable Function Update(ByVal dataSet As tblArtikel_KundenReservierung_Details) As Integer
+            Return Me.Adapter.Update(dataSet, "Artikel_KundenReservierung_Details")
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+        Public Overloads Overridable Function Update(ByVal dataRow As Global.System.Data.DataRow) As Integer
+            Return Me.Adapter.Update(New Global.System.Data.DataRow() {dataRow})
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+        Public Overloads Overridable Function Update(ByVal dataRows() As Global.System.Data.DataRow) As Integer
+            Return Me.Adapter.Update(dataRows)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Delete, true)>  _
+        Public Overloads Overridable Function Delete(ByVal Original_VorgangNr As String, ByVal Original_LfdNr As Short, ByVal Original_ArtikelIdent As Global.System.Nullable(Of Integer), ByVal Original_MengeBestellt As Global.System.Nullable(Of Double), ByVal Original_MengeZugewiesen As Global.System.Nullable(Of Double), ByVal Original_Best_VorgangNr As Global.System.Nullable(Of Integer), ByVal Original_Best_WE_VorgangNr As Global.System.Nullable(Of Integer), ByVal Original_Best_LfdNr As Global.System.Nullable(Of Short), ByVal Original_VK As Global.System.Nullable(Of Double), ByVal Original_vormerken As Boolean, ByVal Original_VerlagBest As Boolean, ByVal Original_MengeAusLagerGebucht As Global.System.Nullable(Of Double), ByVal Original_LagerBuchungsDatum As Global.System.Nullable(Of Date), ByVal Original_Bemerkung As String, ByVal Original_MengeUrsprünglichBestellt As Global.System.Nullable(Of Double), ByVal Original_ZugewiesenDatum As Global.System.Nullable(Of Date), ByVal Original_RückgabeMenge As Integer) As Integer
+            If (Original_VorgangNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("Original_VorgangNr")
+            Else
+                Me.Adapter.DeleteCommand.Parameters(0).Value = CType(Original_VorgangNr,String)
+            End If
+            Me.Adapter.DeleteCommand.Parameters(1).Value = CType(Original_LfdNr,Short)
+            If (Original_ArtikelIdent.HasValue = true) Then
+                Me.Adapter.DeleteCommand.Parameters(2).Value = CType(0,Object)
+                Me.Adapter.DeleteCommand.Parameters(3).Value = CType(Original_ArtikelIdent.Value,Integer)
+            Else
+                Me.Adapter.DeleteCommand.Parameters(2).Value = CType(1,Object)
+                Me.Adapter.DeleteCommand.Parameters(3).Value = Global.System.DBNull.Value
+            End If
+            If (Original_MengeBestellt.HasValue = true) Then
+                Me.Adapter.DeleteCommand.Parameters(4).Value = CType(0,Object)
+                Me.Adapter.DeleteCommand.Parameters(5).Value = CType(Original_MengeBestellt.Value,Double)
+            Else
+                Me.Adapter.DeleteCommand.Parameters(4).Value = CType(1,Object)
+                Me.Adapter.DeleteCommand.Parameters(5).Value = Global.System.DBNull.Value
+            End If
+            If (Original_MengeZugewiesen.HasValue = true) Then
+                Me.Adapter.DeleteCommand.Parameters(6).Value = CType(0,Object)
+                Me.Adapter.DeleteCommand.Parameters(7).Value = CType(Original_MengeZugewiesen.Value,Double)
+            Else
+                Me.Adapter.DeleteCommand.Parameters(6).Value = CType(1,Object)
+                Me.Adapter.DeleteCommand.Parameters(7).Value = Global.System.DBNull.Value
+            End If
+            If (Original_Best_VorgangNr.HasValue = true) Then
+                Me.Adapter.DeleteCommand.Parameters(8).Value = CType(0,Object)
+                Me.Adapter.DeleteCommand.Parameters(9).Value = CType(Original_Best_VorgangNr.Value,Integer)
+            Else
+                Me.Adapter.DeleteCommand.Parameters(8).Value = CType(1,Object)
+                Me.Adapter.DeleteCommand.Parameters(9).Value = Global.System.DBNull.Value
+            End If
+            If (Original_Best_WE_VorgangNr.HasValue = true) Then
+                Me.Adapter.DeleteCommand.Parameters(10).Value = CType(0,Object)
+                Me.Adapter.DeleteCommand.Parameters(11).Value = CType(Original_Best_WE_VorgangNr.Value,Integer)
+            Else
+                Me.Adapter.DeleteCommand.Parameters(10).Value = CType(1,Object)
+                Me.Adapter.DeleteCommand.Parameters(11).Value = Global.System.DBNull.Value
+            End If
+            If (Original_Best_LfdNr.HasValue = true) Then
+                Me.Adapter.DeleteCommand.Parameters(12).Value = CType(0,Object)
+                Me.Adapter.DeleteCommand.Parameters(13).Value = CType(Original_Best_LfdNr.Value,Short)
+            Else
+                Me.Adapter.DeleteCommand.Parameters(12).Value = CType(1,Object)
+                Me.Adapter.DeleteCommand.Parameters(13).Value = Global.System.DBNull.Value
+            End If
+            If (Original_VK.HasValue = true) Then
+                Me.Adapter.DeleteCommand.Parameters(14).Value = CType(0,Object)
+                Me.Adapter.DeleteCommand.Parameters(15).Value = CType(Original_VK.Value,Double)
+            Else
+                Me.Adapter.DeleteCommand.Parameters(14).Value = CType(1,Object)
+                Me.Adapter.DeleteCommand.Parameters(15).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.DeleteCommand.Parameters(16).Value = CType(Original_vormerken,Boolean)
+            Me.Adapter.DeleteCommand.Parameters(17).Value = CType(Original_VerlagBest,Boolean)
+            If (Original_MengeAusLagerGebucht.HasValue = true) Then
+                Me.Adapter.DeleteCommand.Parameters(18).Value = CType(0,Object)
+                Me.Adapter.DeleteCommand.Parameters(19).Value = CType(Original_MengeAusLagerGebucht.Value,Double)
+            Else
+                Me.Adapter.DeleteCommand.Parameters(18).Value = CType(1,Object)
+                Me.Adapter.DeleteCommand.Parameters(19).Value = Global.System.DBNull.Value
+            End If
+            If (Original_LagerBuchungsDatum.HasValue = true) Then
+                Me.Adapter.DeleteCommand.Parameters(20).Value = CType(0,Object)
+                Me.Adapter.DeleteCommand.Parameters(21).Value = CType(Original_LagerBuchungsDatum.Value,Date)
+            Else
+                Me.Adapter.DeleteCommand.Parameters(20).Value = CType(1,Object)
+                Me.Adapter.DeleteCommand.Parameters(21).Value = Global.System.DBNull.Value
+            End If
+            If (Original_Bemerkung Is Nothing) Then
+                Me.Adapter.DeleteCommand.Parameters(22).Value = CType(1,Object)
+                Me.Adapter.DeleteCommand.Parameters(23).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.DeleteCommand.Parameters(22).Value = CType(0,Object)
+                Me.Adapter.DeleteCommand.Parameters(23).Value = CType(Original_Bemerkung,String)
+            End If
+            If (Original_MengeUrsprünglichBestellt.HasValue = true) Then
+                Me.Adapter.DeleteCommand.Parameters(24).Value = CType(0,Object)
+                Me.Adapter.DeleteCommand.Parameters(25).Value = CType(Original_MengeUrsprünglichBestellt.Value,Double)
+            Else
+                Me.Adapter.DeleteCommand.Parameters(24).Value = CType(1,Object)
+                Me.Adapter.DeleteCommand.Parameters(25).Value = Global.System.DBNull.Value
+            End If
+            If (Original_ZugewiesenDatum.HasValue = true) Then
+                Me.Adapter.DeleteCommand.Parameters(26).Value = CType(0,Object)
+                Me.Adapter.DeleteCommand.Parameters(27).Value = CType(Original_ZugewiesenDatum.Value,Date)
+            Else
+                Me.Adapter.DeleteCommand.Parameters(26).Value = CType(1,Object)
+                Me.Adapter.DeleteCommand.Parameters(27).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.DeleteCommand.Parameters(28).Value = CType(Original_RückgabeMenge,Integer)
+            Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.DeleteCommand.Connection.State
+            If ((Me.Adapter.DeleteCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                        <> Global.System.Data.ConnectionState.Open) Then
+                Me.Adapter.DeleteCommand.Connection.Open
+            End If
+            Try 
+                Dim returnValue As Integer = Me.Adapter.DeleteCommand.ExecuteNonQuery
+                Return returnValue
+            Finally
+                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                    Me.Adapter.DeleteCommand.Connection.Close
+                End If
+            End Try
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Insert, true)>  _
+        Public Overloads Overridable Function Insert(ByVal VorgangNr As String, ByVal LfdNr As Short, ByVal ArtikelIdent As Global.System.Nullable(Of Integer), ByVal MengeBestellt As Global.System.Nullable(Of Double), ByVal MengeZugewiesen As Global.System.Nullable(Of Double), ByVal Best_VorgangNr As Global.System.Nullable(Of Integer), ByVal Best_WE_VorgangNr As Global.System.Nullable(Of Integer), ByVal Best_LfdNr As Global.System.Nullable(Of Short), ByVal VK As Global.System.Nullable(Of Double), ByVal vormerken As Boolean, ByVal VerlagBest As Boolean, ByVal BestAbt_Bemerkung As String, ByVal MengeAusLagerGebucht As Global.System.Nullable(Of Double), ByVal LagerBuchungsDatum As Global.System.Nullable(Of Date), ByVal Bemerkung As String, ByVal MengeUrsprünglichBestellt As Global.System.Nullable(Of Double), ByVal ZugewiesenDatum As Global.System.Nullable(Of Date), ByVal RückgabeMenge As Integer) As Integer
+            If (VorgangNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("VorgangNr")
+            Else
+                Me.Adapter.InsertCommand.Parameters(0).Value = CType(VorgangNr,String)
+            End If
+            Me.Adapter.InsertCommand.Parameters(1).Value = CType(LfdNr,Short)
+            If (ArtikelIdent.HasValue = true) Then
+                Me.Adapter.InsertCommand.Parameters(2).Value = CType(ArtikelIdent.Value,Integer)
+            Else
+                Me.Adapter.InsertCommand.Parameters(2).Value = Global.System.DBNull.Value
+            End If
+            If (MengeBestellt.HasValue = true) Then
+                Me.Adapter.InsertCommand.Parameters(3).Value = CType(MengeBestellt.Value,Double)
+            Else
+                Me.Adapter.InsertCommand.Parameters(3).Value = Global.System.DBNull.Value
+            End If
+            If (MengeZugewiesen.HasValue = true) Then
+                Me.Adapter.InsertCommand.Parameters(4).Value = CType(MengeZugewiesen.Value,Double)
+            Else
+                Me.Adapter.InsertCommand.Parameters(4).Value = Global.System.DBNull.Value
+            End If
+            If (Best_VorgangNr.HasValue = true) Then
+                Me.Adapter.InsertCommand.Parameters(5).Value = CType(Best_VorgangNr.Value,Integer)
+            Else
+                Me.Adapter.InsertCommand.Parameters(5).Value = Global.System.DBNull.Value
+            End If
+            If (Best_WE_VorgangNr.HasValue = true) Then
+                Me.Adapter.InsertCommand.Parameters(6).Value = CType(Best_WE_VorgangNr.Value,Integer)
+            Else
+                Me.Adapter.InsertCommand.Parameters(6).Value = Global.System.DBNull.Value
+            End If
+            If (Best_LfdNr.HasValue = true) Then
+                Me.Adapter.InsertCommand.Parameters(7).Value = CType(Best_LfdNr.Value,Short)
+            Else
+                Me.Adapter.InsertCommand.Parameters(7).Value = Global.System.DBNull.Value
+            End If
+            If (VK.HasValue = true) Then
+                Me.Adapter.InsertCommand.Parameters(8).Value = CType(VK.Value,Double)
+            Else
+                Me.Adapter.InsertCommand.Parameters(8).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.InsertCommand.Parameters(9).Value = CType(vormerken,Boolean)
+            Me.Adapter.InsertCommand.Parameters(10).Value = CType(VerlagBest,Boolean)
+            If (BestAbt_Bemerkung Is Nothing) Then
+                Me.Adapter.InsertCommand.Parameters(11).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.InsertCommand.Parameters(11).Value = CType(BestAbt_Bemerkung,String)
+            End If
+            If (MengeAusLagerGebucht.HasValue = true) Then
+                Me.Adapter.InsertCommand.Parameters(12).Value = CType(MengeAusLagerGebucht.Value,Double)
+            Else
+                Me.Adapter.InsertCommand.Parameters(12).Value = Global.System.DBNull.Value
+            End If
+            If (LagerBuchungsDatum.HasValue = true) Then
+                Me.Adapter.InsertCommand.Parameters(13).Value = CType(LagerBuchungsDatum.Value,Date)
+            Else
+                Me.Adapter.InsertCommand.Parameters(13).Value = Global.System.DBNull.Value
+            End If
+            If (Bemerkung Is Nothing) Then
+                Me.Adapter.InsertCommand.Parameters(14).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.InsertCommand.Parameters(14).Value = CType(Bemerkung,String)
+            End If
+            If (MengeUrsprünglichBestellt.HasValue = true) Then
+                Me.Adapter.InsertCommand.Parameters(15).Value = CType(MengeUrsprünglichBestellt.Value,Double)
+            Else
+                Me.Adapter.InsertCommand.Parameters(15).Value = Global.System.DBNull.Value
+            End If
+            If (ZugewiesenDatum.HasValue = true) Then
+                Me.Adapter.InsertCommand.Parameters(16).Value = CType(ZugewiesenDatum.Value,Date)
+            Else
+                Me.Adapter.InsertCommand.Parameters(16).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.InsertCommand.Parameters(17).Value = CType(RückgabeMenge,Integer)
+            Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.InsertCommand.Connection.State
+            If ((Me.Adapter.InsertCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                        <> Global.System.Data.ConnectionState.Open) Then
+                Me.Adapter.InsertCommand.Connection.Open
+            End If
+            Try 
+                Dim returnValue As Integer = Me.Adapter.InsertCommand.ExecuteNonQuery
+                Return returnValue
+            Finally
+                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                    Me.Adapter.InsertCommand.Connection.Close
+                End If
+            End Try
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
+        Public Overloads Overridable Function Update(ByVal VorgangNr As String, ByVal LfdNr As Short, ByVal ArtikelIdent As Global.System.Nullable(Of Integer), ByVal MengeBestellt As Global.System.Nullable(Of Double), ByVal MengeZugewiesen As Global.System.Nullable(Of Double), ByVal Best_VorgangNr As Global.System.Nullable(Of Integer), ByVal Best_WE_VorgangNr As Global.System.Nullable(Of Integer), ByVal Best_LfdNr As Global.System.Nullable(Of Short), ByVal VK As Global.System.Nullable(Of Double), ByVal vormerken As Boolean, ByVal VerlagBest As Boolean, ByVal BestAbt_Bemerkung As String, ByVal MengeAusLagerGebucht As Global.System.Nullable(Of Double), ByVal LagerBuchungsDatum As Global.System.Nullable(Of Date), ByVal Bemerkung As String, ByVal MengeUrsprünglichBestellt As Global.System.Nullable(Of Double), ByVal ZugewiesenDatum As Global.System.Nullable(Of Date), ByVal RückgabeMenge As Integer, ByVal Original_VorgangNr As String, ByVal Original_LfdNr As Short, ByVal Original_ArtikelIdent As Global.System.Nullable(Of Integer), ByVal Original_MengeBestellt As Global.System.Nullable(Of Double), ByVal Original_MengeZugewiesen As Global.System.Nullable(Of Double), ByVal Original_Best_VorgangNr As Global.System.Nullable(Of Integer), ByVal Original_Best_WE_VorgangNr As Global.System.Nullable(Of Integer), ByVal Original_Best_LfdNr As Global.System.Nullable(Of Short), ByVal Original_VK As Global.System.Nullable(Of Double), ByVal Original_vormerken As Boolean, ByVal Original_VerlagBest As Boolean, ByVal Original_MengeAusLagerGebucht As Global.System.Nullable(Of Double), ByVal Original_LagerBuchungsDatum As Global.System.Nullable(Of Date), ByVal Original_Bemerkung As String, ByVal Original_MengeUrsprünglichBestellt As Global.System.Nullable(Of Double), ByVal Original_ZugewiesenDatum As Global.System.Nullable(Of Date), ByVal Original_RückgabeMenge As Integer) As Integer
+            If (VorgangNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("VorgangNr")
+            Else
+                Me.Adapter.UpdateCommand.Parameters(0).Value = CType(VorgangNr,String)
+            End If
+            Me.Adapter.UpdateCommand.Parameters(1).Value = CType(LfdNr,Short)
+            If (ArtikelIdent.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(2).Value = CType(ArtikelIdent.Value,Integer)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(2).Value = Global.System.DBNull.Value
+            End If
+            If (MengeBestellt.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(3).Value = CType(MengeBestellt.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(3).Value = Global.System.DBNull.Value
+            End If
+            If (MengeZugewiesen.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(4).Value = CType(MengeZugewiesen.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(4).Value = Global.System.DBNull.Value
+            End If
+            If (Best_VorgangNr.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(5).Value = CType(Best_VorgangNr.Value,Integer)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(5).Value = Global.System.DBNull.Value
+            End If
+            If (Best_WE_VorgangNr.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(6).Value = CType(Best_WE_VorgangNr.Value,Integer)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(6).Value = Global.System.DBNull.Value
+            End If
+            If (Best_LfdNr.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(7).Value = CType(Best_LfdNr.Value,Short)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(7).Value = Global.System.DBNull.Value
+            End If
+            If (VK.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(8).Value = CType(VK.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(8).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(9).Value = CType(vormerken,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(10).Value = CType(VerlagBest,Boolean)
+            If (BestAbt_Bemerkung Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(11).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(11).Value = CType(BestAbt_Bemerkung,String)
+            End If
+            If (MengeAusLagerGebucht.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(12).Value = CType(MengeAusLagerGebucht.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(12).Value = Global.System.DBNull.Value
+            End If
+            If (LagerBuchungsDatum.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(13).Value = CType(LagerBuchungsDatum.Value,Date)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(13).Value = Global.System.DBNull.Value
+            End If
+            If (Bemerkung Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(14).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(14).Value = CType(Bemerkung,String)
+            End If
+            If (MengeUrsprünglichBestellt.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(15).Value = CType(MengeUrsprünglichBestellt.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(15).Value = Global.System.DBNull.Value
+            End If
+            If (ZugewiesenDatum.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(16).Value = CType(ZugewiesenDatum.Value,Date)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(16).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(17).Value = CType(RückgabeMenge,Integer)
+            If (Original_VorgangNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("Original_VorgangNr")
+            Else
+                Me.Adapter.UpdateCommand.Parameters(18).Value = CType(Original_VorgangNr,String)
+            End If
+            Me.Adapter.UpdateCommand.Parameters(19).Value = CType(Original_LfdNr,Short)
+            If (Original_ArtikelIdent.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(20).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(21).Value = CType(Original_ArtikelIdent.Value,Integer)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(20).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(21).Value = Global.System.DBNull.Value
+            End If
+            If (Original_MengeBestellt.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(22).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(23).Value = CType(Original_MengeBestellt.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(22).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(23).Value = Global.System.DBNull.Value
+            End If
+            If (Original_MengeZugewiesen.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(24).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(25).Value = CType(Original_MengeZugewiesen.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(24).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(25).Value = Global.System.DBNull.Value
+            End If
+            If (Original_Best_VorgangNr.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(26).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(27).Value = CType(Original_Best_VorgangNr.Value,Integer)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(26).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(27).Value = Global.System.DBNull.Value
+            End If
+            If (Original_Best_WE_VorgangNr.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(28).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(29).Value = CType(Original_Best_WE_VorgangNr.Value,Integer)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(28).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(29).Value = Global.System.DBNull.Value
+            End If
+            If (Original_Best_LfdNr.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(30).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(31).Value = CType(Original_Best_LfdNr.Value,Short)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(30).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(31).Value = Global.System.DBNull.Value
+            End If
+            If (Original_VK.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(32).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(33).Value = CType(Original_VK.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(32).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(33).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(34).Value = CType(Original_vormerken,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(35).Value = CType(Original_VerlagBest,Boolean)
+            If (Original_MengeAusLagerGebucht.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(36).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(37).Value = CType(Original_MengeAusLagerGebucht.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(36).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(37).Value = Global.System.DBNull.Value
+            End If
+            If (Original_LagerBuchungsDatum.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(38).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(39).Value = CType(Original_LagerBuchungsDatum.Value,Date)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(38).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(39).Value = Global.System.DBNull.Value
+            End If
+            If (Original_Bemerkung Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(40).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(41).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(40).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(41).Value = CType(Original_Bemerkung,String)
+            End If
+            If (Original_MengeUrsprünglichBestellt.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(42).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(43).Value = CType(Original_MengeUrsprünglichBestellt.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(42).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(43).Value = Global.System.DBNull.Value
+            End If
+            If (Original_ZugewiesenDatum.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(44).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(45).Value = CType(Original_ZugewiesenDatum.Value,Date)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(44).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(45).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(46).Value = CType(Original_RückgabeMenge,Integer)
+            Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.UpdateCommand.Connection.State
+            If ((Me.Adapter.UpdateCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                        <> Global.System.Data.ConnectionState.Open) Then
+                Me.Adapter.UpdateCommand.Connection.Open
+            End If
+            Try 
+                Dim returnValue As Integer = Me.Adapter.UpdateCommand.ExecuteNonQuery
+                Return returnValue
+            Finally
+                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                    Me.Adapter.UpdateCommand.Connection.Close
+                End If
+            End Try
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
+        Public Overloads Overridable Function Update(ByVal ArtikelIdent As Global.System.Nullable(Of Integer), ByVal MengeBestellt As Global.System.Nullable(Of Double), ByVal MengeZugewiesen As Global.System.Nullable(Of Double), ByVal Best_VorgangNr As Global.System.Nullable(Of Integer), ByVal Best_WE_VorgangNr As Global.System.Nullable(Of Integer), ByVal Best_LfdNr As Global.System.Nullable(Of Short), ByVal VK As Global.System.Nullable(Of Double), ByVal vormerken As Boolean, ByVal VerlagBest As Boolean, ByVal BestAbt_Bemerkung As String, ByVal MengeAusLagerGebucht As Global.System.Nullable(Of Double), ByVal LagerBuchungsDatum As Global.System.Nullable(Of Date), ByVal Bemerkung As String, ByVal MengeUrsprünglichBestellt As Global.System.Nullable(Of Double), ByVal ZugewiesenDatum As Global.System.Nullable(Of Date), ByVal RückgabeMenge As Integer, ByVal Original_VorgangNr As String, ByVal Original_LfdNr As Short, ByVal Original_ArtikelIdent As Global.System.Nullable(Of Integer), ByVal Original_MengeBestellt As Global.System.Nullable(Of Double), ByVal Original_MengeZugewiesen As Global.System.Nullable(Of Double), ByVal Original_Best_VorgangNr As Global.System.Nullable(Of Integer), ByVal Original_Best_WE_VorgangNr As Global.System.Nullable(Of Integer), ByVal Original_Best_LfdNr As Global.System.Nullable(Of Short), ByVal Original_VK As Global.System.Nullable(Of Double), ByVal Original_vormerken As Boolean, ByVal Original_VerlagBest As Boolean, ByVal Original_MengeAusLagerGebucht As Global.System.Nullable(Of Double), ByVal Original_LagerBuchungsDatum As Global.System.Nullable(Of Date), ByVal Original_Bemerkung As String, ByVal Original_MengeUrsprünglichBestellt As Global.System.Nullable(Of Double), ByVal Original_ZugewiesenDatum As Global.System.Nullable(Of Date), ByVal Original_RückgabeMenge As Integer) As Integer
+            Return Me.Update(Original_VorgangNr, Original_LfdNr, ArtikelIdent, MengeBestellt, MengeZugewiesen, Best_VorgangNr, Best_WE_VorgangNr, Best_LfdNr, VK, vormerken, VerlagBest, BestAbt_Bemerkung, MengeAusLagerGebucht, LagerBuchungsDatum, Bemerkung, MengeUrsprünglichBestellt, ZugewiesenDatum, RückgabeMenge, Original_VorgangNr, Original_LfdNr, Original_ArtikelIdent, Original_MengeBestellt, Original_MengeZugewiesen, Original_Best_VorgangNr, Original_Best_WE_VorgangNr, Original_Best_LfdNr, Original_VK, Original_vormerken, Original_VerlagBest, Original_MengeAusLagerGebucht, Original_LagerBuchungsDatum, Original_Bemerkung, Original_MengeUrsprünglichBestellt, Original_ZugewiesenDatum, Original_RückgabeMenge)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+        Public Overloads Overridable Function SumBestellt(ByVal Artikelident As Global.System.Nullable(Of Integer)) As Object
+            Dim command As Global.System.Data.SqlClient.SqlCommand = Me.CommandCollection(4)
+            If (Artikelident.HasValue = true) Then
+                command.Parameters(0).Value = CType(Artikelident.Value,Integer)
+            Else
+                command.Parameters(0).Value = Global.System.DBNull.Value
+            End If
+            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
+            If ((command.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                        <> Global.System.Data.ConnectionState.Open) Then
+                command.Connection.Open
+            End If
+            Dim returnValue As Object
+            Try 
+                returnValue = command.ExecuteScalar
+            Finally
+                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                    command.Connection.Close
+                End If
+            End Try
+            If ((returnValue Is Nothing)  _
+                        OrElse (returnValue.GetType Is GetType(Global.System.DBNull))) Then
+                Return Nothing
+            Else
+                Return CType(returnValue,Object)
+            End If
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+        Public Overloads Overridable Function SumZugewiesen(ByVal Artikelident As Global.System.Nullable(Of Integer)) As Global.System.Nullable(Of Double)
+            Dim command As Global.System.Data.SqlClient.SqlCommand = Me.CommandCollection(5)
+            If (Artikelident.HasValue = true) Then
+                command.Parameters(0).Value = CType(Artikelident.Value,Integer)
+            Else
+                command.Parameters(0).Value = Global.System.DBNull.Value
+            End If
+            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
+            If ((command.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                        <> Global.System.Data.ConnectionState.Open) Then
+                command.Connection.Open
+            End If
+            Dim returnValue As Object
+            Try 
+                returnValue = command.ExecuteScalar
+            Finally
+                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                    command.Connection.Close
+                End If
+            End Try
+            If ((returnValue Is Nothing)  _
+                        OrElse (returnValue.GetType Is GetType(Global.System.DBNull))) Then
+                Return New Global.System.Nullable(Of Double)()
+            Else
+                Return New Global.System.Nullable(Of Double)(CType(returnValue,Double))
+            End If
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, false)>  _
+        Public Overloads Overridable Function UpdateMengeBestellt_BestVorgangNr_LfdNr(ByVal MengeBestellt As Global.System.Nullable(Of Double), ByVal Best_VorgangNr As Global.System.Nullable(Of Integer), ByVal Best_LfdNr As Global.System.Nullable(Of Short), ByVal VorgangNr As String, ByVal LfdNr As Short) As Integer
+            Dim command As Global.System.Data.SqlClient.SqlCommand = Me.CommandCollection(6)
+            If (MengeBestellt.HasValue = true) Then
+                command.Parameters(0).Value = CType(MengeBestellt.Value,Double)
+            Else
+                command.Parameters(0).Value = Global.System.DBNull.Value
+            End If
+            If (Best_VorgangNr.HasValue = true) Then
+                command.Parameters(1).Value = CType(Best_VorgangNr.Value,Integer)
+            Else
+                command.Parameters(1).Value = Global.System.DBNull.Value
+            End If
+            If (Best_LfdNr.HasValue = true) Then
+                command.Parameters(2).Value = CType(Best_LfdNr.Value,Short)
+            Else
+                command.Parameters(2).Value = Global.System.DBNull.Value
+            End If
+            If (VorgangNr Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("VorgangNr")
+            Else
+                command.Parameters(3).Value = CType(VorgangNr,String)
+            End If
+            command.Parameters(4).Value = CType(LfdNr,Short)
+            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
+            If ((command.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                        <> Global.System.Data.ConnectionState.Open) Then
+                command.Connection.Open
+            End If
+            Dim returnValue As Integer
+            Try 
+                returnValue = command.ExecuteNonQuery
+            Finally
+                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                    command.Connection.Close
+                End If
+            End Try
+            Return returnValue
+        End Function
+    End Class
+    
+End Namespace

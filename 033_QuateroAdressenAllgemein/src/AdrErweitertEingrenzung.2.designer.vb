@@ -1,0 +1,56 @@
+Partial Class AdrErweitertEingrenzung
+    Inherits Quatero.Basis.Forms.EvrovanForm
+
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabFiltern As System.Windows.Forms.TabPage
+    Friend WithEvents TabSortieren As System.Windows.Forms.TabPage
+    Friend WithEvents TabUmsatz As System.Windows.Forms.TabPage
+    Friend WithEvents TabInteressen As System.Windows.Forms.TabPage
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cmbVergleich1 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbFeld1 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents cmbGruppe As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents txtVergleichMit1 As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtVergleichMit6 As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents cmbVergleich6 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbFeld6 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents txtVergleichMit5 As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents cmbVergleich5 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbFeld5 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents txtVergleichMit4 As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents cmbVergleich4 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbFeld4 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents txtVergleichMit3 As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents cmbVergleich3 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbFeld3 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents txtVergleichMit2 As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents cmbVergleich2 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbFeld2 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbVerknüpf6 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbVerknüpf5 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbVerknüpf4 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbVerknüpf3 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbVerknüpf2 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents btnFunktion As System.Windows.Forms.Button
+    Friend WithEvents btnAbbrechen As System.Windows.Forms.Button
+    Friend WithEvents cmbSortierenNachFeld As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents grpSortierenNach As Quatero.Controls.EvrovanGroupBox
+    Friend WithEvents radSortNachAbsteigend As Quatero.Controls.EvrovanRadioButton
+    Friend WithEvents radSortNachAufsteigend As Quatero.Controls.EvrovanRadioButton
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents grpSortierenDannNach As Quatero.Controls.EvrovanGroupBox
+    Friend WithEvents radSortDannNachAbsteigend As Quatero.Controls.EvrovanRadioButton
+    Friend WithEvents radSortDannNachAufsteigend As Quatero.Controls.EvrovanRadioButton
+    Friend WithEvents cmbSortierenDannNach As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents txtUmsatzNettoBis As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtUmsatzNettoVon As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents ctlEingRechDatum As Quatero.Controls.ctlEingrenzDatumVonBis
+    Friend WithEvents dtpRechDatumBis As Quatero.Controls.EvrovanDateTimePicker
+    Friend WithEvents dtpRechDatumVon As Quatero.Controls.EvrovanDateTimePicker
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents EvrovanGroupBox2 As Quatero.Controls.EvrovanGroupBox
+End Class

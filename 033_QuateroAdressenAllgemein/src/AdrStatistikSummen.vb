@@ -1,0 +1,19 @@
+''' <summary>
+''' Only holds values and computes nothing; each Eigen/Fremd pair keeps the same measure in two
+''' separate totals.
+''' </summary>
+Public Class AdrStatistikSummen
+    Public Property SummeNettoEigen As Double
+    Public Property SummeNettoFremd As Double
+    Public Property SummeBruttoEigen As Double
+    Public Property SummeBruttoFremd As Double
+    Public Property SummeOffenEigen As Double
+    Public Property SummeOffenFremd As Double
+    Public Property SummeFälligEigen As Double
+    Public Property SummeFälligFremd As Double
+    Public Property AnzahlEigen As Integer
+    Public Property AnzahlFremd As Integer
+    Public Property DGV_JahresUmsatz As Double
+    Public Property UmsatzJahre As Double
+    Public Property DGV_Mahnstufe As Double
+End Class

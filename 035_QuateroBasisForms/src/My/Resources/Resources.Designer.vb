@@ -1,0 +1,105 @@
+Option Strict On
+Option Explicit On
+
+
+Namespace My.Resources
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "4.0.0.0"),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(),  _
+     Global.Microsoft.VisualBasic.HideModuleNameAttribute()>  _
+    Public Module Resources
+        
+        Private resourceMan As Global.System.Resources.ResourceManager
+        
+        Private resourceCulture As Global.System.Globalization.CultureInfo
+        
+        '<summary>
+        '  Gibt die zwischengespeicherte ResourceManager-Instanz zurück, die von dieser Klasse verwendet wird.
+        '</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Public ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("Quatero.Basis.Forms.Resources", GetType(Resources).Assembly)
+                    resourceMan = temp
+                End If
+                Return resourceMan
+            End Get
+        End Property
+        
+        '<summary>
+        '  Überschreibt die CurrentUICulture-Eigenschaft des aktuellen Threads für alle
+        '  Ressourcenzuordnungen, die diese stark typisierte Ressourcenklasse verwenden.
+        '</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Public Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+            Set(ByVal value As Global.System.Globalization.CultureInfo)
+                resourceCulture = value
+            End Set
+        End Property
+        
+        '<summary>
+        '  Sucht eine lokalisierte Ressource vom Typ System.Drawing.Bitmap.
+        '</summary>
+        Public ReadOnly Property Fehler() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Fehler", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '<summary>
+        '  Sucht eine lokalisierte Ressource vom Typ System.Drawing.Bitmap.
+        '</summary>
+        Public ReadOnly Property help() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("help", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '<summary>
+        '  Sucht eine lokalisierte Ressource vom Typ System.Drawing.Bitmap.
+        '</summary>
+        Public ReadOnly Property info() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("info", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '<summary>
+        '  Sucht eine lokalisierte Ressource vom Typ System.Drawing.Icon ähnelt (Symbol).
+        '</summary>
+        Public ReadOnly Property LibrasIcon() As System.Drawing.Icon
+            Get
+                Dim obj As Object = ResourceManager.GetObject("LibrasIcon", resourceCulture)
+                Return CType(obj,System.Drawing.Icon)
+            End Get
+        End Property
+        
+        '<summary>
+        '  Sucht eine lokalisierte Ressource vom Typ System.Drawing.Icon ähnelt (Symbol).
+        '</summary>
+        Public ReadOnly Property EvrovanIcon() As System.Drawing.Icon
+            Get
+                Dim obj As Object = ResourceManager.GetObject("EvrovanIcon", resourceCulture)
+                Return CType(obj,System.Drawing.Icon)
+            End Get
+        End Property
+        
+        '<summary>
+        '  Sucht eine lokalisierte Ressource vom Typ System.Drawing.Bitmap.
+        '</summary>
+        Public ReadOnly Property Warning() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Warning", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+    End Module
+End Namespace

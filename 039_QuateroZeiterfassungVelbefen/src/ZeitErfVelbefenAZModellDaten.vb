@@ -1,0 +1,10 @@
+''' <summary>
+''' Plain data record pairing an AZNummer with its display Name.
+''' </summary>
+Public Class ZeitErfVelbefenAZModellDaten
+
+    Public Property AZNummer As Integer
+
+    Public Property Name As String
+
+End Class

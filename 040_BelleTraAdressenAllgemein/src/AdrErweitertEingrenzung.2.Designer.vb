@@ -1,0 +1,55 @@
+Partial Class AdrErweitertEingrenzung
+    Inherits Belletra.Basis.Forms.BelletraForm
+
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabFiltern As System.Windows.Forms.TabPage
+    Friend WithEvents TabSortieren As System.Windows.Forms.TabPage
+    Friend WithEvents TabUmsatz As System.Windows.Forms.TabPage
+    Friend WithEvents TabInteressen As System.Windows.Forms.TabPage
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cmbVergleich1 As Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbFeld1 As Basis.Controls.BelletraComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents cmbGruppe As Basis.Controls.BelletraComboBox
+    Friend WithEvents txtVergleichMit1 As Basis.Controls.BelletraTextBox
+    Friend WithEvents txtVergleichMit6 As Basis.Controls.BelletraTextBox
+    Friend WithEvents cmbVergleich6 As Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbFeld6 As Basis.Controls.BelletraComboBox
+    Friend WithEvents txtVergleichMit5 As Basis.Controls.BelletraTextBox
+    Friend WithEvents cmbVergleich5 As Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbFeld5 As Basis.Controls.BelletraComboBox
+    Friend WithEvents txtVergleichMit4 As Basis.Controls.BelletraTextBox
+    Friend WithEvents cmbVergleich4 As Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbFeld4 As Basis.Controls.BelletraComboBox
+    Friend WithEvents txtVergleichMit3 As Basis.Controls.BelletraTextBox
+    Friend WithEvents cmbVergleich3 As Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbFeld3 As Basis.Controls.BelletraComboBox
+    Friend WithEvents txtVergleichMit2 As Basis.Controls.BelletraTextBox
+    Friend WithEvents cmbVergleich2 As Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbFeld2 As Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbVerknüpf6 As Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbVerknüpf5 As Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbVerknüpf4 As Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbVerknüpf3 As Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbVerknüpf2 As Basis.Controls.BelletraComboBox
+    Friend WithEvents btnFunktion As System.Windows.Forms.Button
+    Friend WithEvents btnAbbrechen As System.Windows.Forms.Button
+    Friend WithEvents cmbSortierenNachFeld As Basis.Controls.BelletraComboBox
+    Friend WithEvents grpSortierenNach As Basis.Controls.BelletraGroupBox
+    Friend WithEvents radSortNachAbsteigend As Basis.Controls.BelletraRadioButton
+    Friend WithEvents radSortNachAufsteigend As Basis.Controls.BelletraRadioButton
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents grpSortierenDannNach As Basis.Controls.BelletraGroupBox
+    Friend WithEvents radSortDannNachAbsteigend As Basis.Controls.BelletraRadioButton
+    Friend WithEvents radSortDannNachAufsteigend As Basis.Controls.BelletraRadioButton
+    Friend WithEvents cmbSortierenDannNach As Basis.Controls.BelletraComboBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents txtUmsatzNettoBis As Basis.Controls.BelletraTextBox
+    Friend WithEvents txtUmsatzNettoVon As Basis.Controls.BelletraTextBox
+    Friend WithEvents ctlEingRechDatum As Controls.ctlEingrenzDatumVonBis
+    Friend WithEvents dtpRechDatumBis As Controls.BelletraDateTimePicker
+    Friend WithEvents dtpRechDatumVon As Controls.BelletraDateTimePicker
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+End Class

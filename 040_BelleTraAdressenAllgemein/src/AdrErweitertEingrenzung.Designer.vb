@@ -1,0 +1,1467 @@
+Partial Class AdrErweitertEingrenzung
+    Inherits Belletra.Basis.Forms.BelletraForm
+
+    'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
+    'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
+    'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrErweitertEingrenzung))
+        Me.TabControl1 = New System.Windows.Forms.TabControl()
+        Me.TabFiltern = New System.Windows.Forms.TabPage()
+        Me.chkMarkiert6 = New System.Windows.Forms.CheckBox()
+        Me.chkMarkiert5 = New System.Windows.Forms.CheckBox()
+        Me.chkMarkiert4 = New System.Windows.Forms.CheckBox()
+        Me.chkMarkiert3 = New System.Windows.Forms.CheckBox()
+        Me.chkMarkiert2 = New System.Windows.Forms.CheckBox()
+        Me.chkMarkiert1 = New System.Windows.Forms.CheckBox()
+        Me.cmbVerknüpf1 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.lblVergleichStrich6 = New System.Windows.Forms.Label()
+        Me.txtVergleichBis6 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtVergleichVon6 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.lblVergleichStrich5 = New System.Windows.Forms.Label()
+        Me.txtVergleichBis5 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtVergleichVon5 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.lblVergleichStrich4 = New System.Windows.Forms.Label()
+        Me.txtVergleichBis4 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtVergleichVon4 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.lblVergleichStrich3 = New System.Windows.Forms.Label()
+        Me.txtVergleichBis3 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtVergleichVon3 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.lblVergleichStrich2 = New System.Windows.Forms.Label()
+        Me.txtVergleichBis2 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtVergleichVon2 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.lblVergleichStrich1 = New System.Windows.Forms.Label()
+        Me.txtVergleichBis1 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtVergleichVon1 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.cmbVerknüpf6 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbVerknüpf5 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbVerknüpf4 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbVerknüpf3 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbVerknüpf2 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.txtVergleichMit6 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.cmbVergleich6 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbFeld6 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.txtVergleichMit5 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.cmbVergleich5 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbFeld5 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.txtVergleichMit4 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.cmbVergleich4 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbFeld4 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.txtVergleichMit3 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.cmbVergleich3 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbFeld3 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.txtVergleichMit2 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.cmbVergleich2 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbFeld2 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.txtVergleichMit1 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.cmbVergleich1 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbFeld1 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.cmbGruppe = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.TabSortieren = New System.Windows.Forms.TabPage()
+        Me.grpSortierenDannNach = New Belletra.Basis.Controls.BelletraGroupBox()
+        Me.radSortDannNachAbsteigend = New Belletra.Basis.Controls.BelletraRadioButton()
+        Me.radSortDannNachAufsteigend = New Belletra.Basis.Controls.BelletraRadioButton()
+        Me.cmbSortierenDannNach = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.grpSortierenNach = New Belletra.Basis.Controls.BelletraGroupBox()
+        Me.radSortNachAbsteigend = New Belletra.Basis.Controls.BelletraRadioButton()
+        Me.radSortNachAufsteigend = New Belletra.Basis.Controls.BelletraRadioButton()
+        Me.cmbSortierenNachFeld = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.TabUmsatz = New System.Windows.Forms.TabPage()
+        Me.check_LSUmsatz = New System.Windows.Forms.CheckBox()
+        Me.check_RGUmsatz = New System.Windows.Forms.CheckBox()
+        Me.check_KasseUmsatz = New System.Windows.Forms.CheckBox()
+        Me.BelletraGroupBox2 = New Belletra.Basis.Controls.BelletraGroupBox()
+        Me.ctlEingRechDatum = New Belletra.Controls.ctlEingrenzDatumVonBis()
+        Me.dtpRechDatumBis = New Belletra.Controls.BelletraDateTimePicker()
+        Me.dtpRechDatumVon = New Belletra.Controls.BelletraDateTimePicker()
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.BelletraGroupBox1 = New Belletra.Basis.Controls.BelletraGroupBox()
+        Me.txtUmsatzNettoVon = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtUmsatzNettoBis = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.TabInteressen = New System.Windows.Forms.TabPage()
+        Me.grpInteressen = New Belletra.Basis.Controls.BelletraGroupBox()
+        Me.cmbInteresseVerknpf1 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbInteresseVerknpf4 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbInteresse4 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbInteresseVerknpf3 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbInteresseVerknpf2 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbInteresse3 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbInteresse2 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbInteresse1 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.chkGlobal = New System.Windows.Forms.CheckBox()
+        Me.btnFunktion = New System.Windows.Forms.Button()
+        Me.btnAbbrechen = New System.Windows.Forms.Button()
+        Me.btnZurücksetzen = New System.Windows.Forms.Button()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.btnSpeichern = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnLoeschen = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnNeu = New Belletra.Basis.Controls.BelletraButton()
+        Me.cmbAuswahl = New System.Windows.Forms.ComboBox()
+        Me.TabControl1.SuspendLayout()
+        Me.TabFiltern.SuspendLayout()
+        Me.TabSortieren.SuspendLayout()
+        Me.grpSortierenDannNach.SuspendLayout()
+        Me.grpSortierenNach.SuspendLayout()
+        Me.TabUmsatz.SuspendLayout()
+        Me.BelletraGroupBox2.SuspendLayout()
+        Me.BelletraGroupBox1.SuspendLayout()
+        Me.TabInteressen.SuspendLayout()
+        Me.grpInteressen.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'TabControl1
+        '
+        Me.TabControl1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.TabControl1.Controls.Add(Me.TabFiltern)
+        Me.TabControl1.Controls.Add(Me.TabSortieren)
+        Me.TabControl1.Controls.Add(Me.TabUmsatz)
+        Me.TabControl1.Controls.Add(Me.TabInteressen)
+        Me.TabControl1.Location = New System.Drawing.Point(12, 61)
+        Me.TabControl1.Name = "TabControl1"
+        Me.TabControl1.SelectedIndex = 0
+        Me.TabControl1.Size = New System.Drawing.Size(585, 288)
+        Me.TabControl1.TabIndex = 0
+        '
+        'TabFiltern
+        '
+        Me.TabFiltern.Controls.Add(Me.chkMarkiert6)
+        Me.TabFiltern.Controls.Add(Me.chkMarkiert5)
+        Me.TabFiltern.Controls.Add(Me.chkMarkiert4)
+        Me.TabFiltern.Controls.Add(Me.chkMarkiert3)
+        Me.TabFiltern.Controls.Add(Me.chkMarkiert2)
+        Me.TabFiltern.Controls.Add(Me.chkMarkiert1)
+        Me.TabFiltern.Controls.Add(Me.cmbVerknüpf1)
+        Me.TabFiltern.Controls.Add(Me.lblVergleichStrich6)
+        Me.TabFiltern.Controls.Add(Me.txtVergleichBis6)
+        Me.TabFiltern.Controls.Add(Me.txtVergleichVon6)
+        Me.TabFiltern.Controls.Add(Me.lblVergleichStrich5)
+        Me.TabFiltern.Controls.Add(Me.txtVergleichBis5)
+        Me.TabFiltern.Controls.Add(Me.txtVergleichVon5)
+        Me.TabFiltern.Controls.Add(Me.lblVergleichStrich4)
+        Me.TabFiltern.Controls.Add(Me.txtVergleichBis4)
+        Me.TabFiltern.Controls.Add(Me.txtVergleichVon4)
+        Me.TabFiltern.Controls.Add(Me.lblVergleichStrich3)
+        Me.TabFiltern.Controls.Add(Me.txtVergleichBis3)
+        Me.TabFiltern.Controls.Add(Me.txtVergleichVon3)
+        Me.TabFiltern.Controls.Add(Me.lblVergleichStrich2)
+        Me.TabFiltern.Controls.Add(Me.txtVergleichBis2)
+        Me.TabFiltern.Controls.Add(Me.txtVergleichVon2)
+        Me.TabFiltern.Controls.Add(Me.lblVergleichStrich1)
+        Me.TabFiltern.Controls.Add(Me.txtVergleichBis1)
+        Me.TabFiltern.Controls.Add(Me.txtVergleichVon1)
+        Me.TabFiltern.Controls.Add(Me.cmbVerknüpf6)
+        Me.TabFiltern.Controls.Add(Me.cmbVerknüpf5)
+        Me.TabFiltern.Controls.Add(Me.cmbVerknüpf4)
+        Me.TabFiltern.Controls.Add(Me.cmbVerknüpf3)
+        Me.TabFiltern.Controls.Add(Me.cmbVerknüpf2)
+        Me.TabFiltern.Controls.Add(Me.txtVergleichMit6)
+        Me.TabFiltern.Controls.Add(Me.cmbVergleich6)
+        Me.TabFiltern.Controls.Add(Me.cmbFeld6)
+        Me.TabFiltern.Controls.Add(Me.txtVergleichMit5)
+        Me.TabFiltern.Controls.Add(Me.cmbVergleich5)
+        Me.TabFiltern.Controls.Add(Me.cmbFeld5)
+        Me.TabFiltern.Controls.Add(Me.txtVergleichMit4)
+        Me.TabFiltern.Controls.Add(Me.cmbVergleich4)
+        Me.TabFiltern.Controls.Add(Me.cmbFeld4)
+        Me.TabFiltern.Controls.Add(Me.txtVergleichMit3)
+        Me.TabFiltern.Controls.Add(Me.cmbVergleich3)
+        Me.TabFiltern.Controls.Add(Me.cmbFeld3)
+        Me.TabFiltern.Controls.Add(Me.txtVergleichMit2)
+        Me.TabFiltern.Controls.Add(Me.cmbVergleich2)
+        Me.TabFiltern.Controls.Add(Me.cmbFeld2)
+        Me.TabFiltern.Controls.Add(Me.txtVergleichMit1)
+        Me.TabFiltern.Controls.Add(Me.cmbVergleich1)
+        Me.TabFiltern.Controls.Add(Me.cmbFeld1)
+        Me.TabFiltern.Controls.Add(Me.Label3)
+        Me.TabFiltern.Controls.Add(Me.Label2)
+        Me.TabFiltern.Controls.Add(Me.cmbGruppe)
+        Me.TabFiltern.Controls.Add(Me.Label1)
+        Me.TabFiltern.Location = New System.Drawing.Point(4, 22)
+        Me.TabFiltern.Name = "TabFiltern"
+        Me.TabFiltern.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabFiltern.Size = New System.Drawing.Size(577, 262)
+        Me.TabFiltern.TabIndex = 0
+        Me.TabFiltern.Text = "Filter"
+        Me.TabFiltern.UseVisualStyleBackColor = True
+        '
+        'chkMarkiert6
+        '
+        Me.chkMarkiert6.Checked = True
+        Me.chkMarkiert6.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkMarkiert6.Location = New System.Drawing.Point(412, 216)
+        Me.chkMarkiert6.Name = "chkMarkiert6"
+        Me.chkMarkiert6.Size = New System.Drawing.Size(28, 24)
+        Me.chkMarkiert6.TabIndex = 52
+        Me.chkMarkiert6.Tag = "Markiert"
+        Me.chkMarkiert6.UseVisualStyleBackColor = True
+        Me.chkMarkiert6.Visible = False
+        '
+        'chkMarkiert5
+        '
+        Me.chkMarkiert5.Checked = True
+        Me.chkMarkiert5.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkMarkiert5.Location = New System.Drawing.Point(412, 189)
+        Me.chkMarkiert5.Name = "chkMarkiert5"
+        Me.chkMarkiert5.Size = New System.Drawing.Size(28, 24)
+        Me.chkMarkiert5.TabIndex = 51
+        Me.chkMarkiert5.Tag = "Markiert"
+        Me.chkMarkiert5.UseVisualStyleBackColor = True
+        Me.chkMarkiert5.Visible = False
+        '
+        'chkMarkiert4
+        '
+        Me.chkMarkiert4.Checked = True
+        Me.chkMarkiert4.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkMarkiert4.Location = New System.Drawing.Point(412, 162)
+        Me.chkMarkiert4.Name = "chkMarkiert4"
+        Me.chkMarkiert4.Size = New System.Drawing.Size(28, 24)
+        Me.chkMarkiert4.TabIndex = 50
+        Me.chkMarkiert4.Tag = "Markiert"
+        Me.chkMarkiert4.UseVisualStyleBackColor = True
+        Me.chkMarkiert4.Visible = False
+        '
+        'chkMarkiert3
+        '
+        Me.chkMarkiert3.Checked = True
+        Me.chkMarkiert3.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkMarkiert3.Location = New System.Drawing.Point(412, 135)
+        Me.chkMarkiert3.Name = "chkMarkiert3"
+        Me.chkMarkiert3.Size = New System.Drawing.Size(28, 24)
+        Me.chkMarkiert3.TabIndex = 49
+        Me.chkMarkiert3.Tag = "Markiert"
+        Me.chkMarkiert3.UseVisualStyleBackColor = True
+        Me.chkMarkiert3.Visible = False
+        '
+        'chkMarkiert2
+        '
+        Me.chkMarkiert2.Checked = True
+        Me.chkMarkiert2.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkMarkiert2.Location = New System.Drawing.Point(412, 108)
+        Me.chkMarkiert2.Name = "chkMarkiert2"
+        Me.chkMarkiert2.Size = New System.Drawing.Size(28, 24)
+        Me.chkMarkiert2.TabIndex = 48
+        Me.chkMarkiert2.Tag = "Markiert"
+        Me.chkMarkiert2.UseVisualStyleBackColor = True
+        Me.chkMarkiert2.Visible = False
+        '
+        'chkMarkiert1
+        '
+        Me.chkMarkiert1.Checked = True
+        Me.chkMarkiert1.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkMarkiert1.Location = New System.Drawing.Point(412, 80)
+        Me.chkMarkiert1.Name = "chkMarkiert1"
+        Me.chkMarkiert1.Size = New System.Drawing.Size(28, 24)
+        Me.chkMarkiert1.TabIndex = 47
+        Me.chkMarkiert1.Tag = "Markiert"
+        Me.chkMarkiert1.UseVisualStyleBackColor = True
+        Me.chkMarkiert1.Visible = False
+        '
+        'cmbVerknüpf1
+        '
+        Me.cmbVerknüpf1.BackColor = System.Drawing.Color.Red
+        Me.cmbVerknüpf1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbVerknüpf1.FormattingEnabled = True
+        Me.cmbVerknüpf1.Location = New System.Drawing.Point(18, 82)
+        Me.cmbVerknüpf1.Name = "cmbVerknüpf1"
+        Me.cmbVerknüpf1.Size = New System.Drawing.Size(63, 21)
+        Me.cmbVerknüpf1.TabIndex = 45
+        Me.cmbVerknüpf1.Visible = False
+        '
+        'lblVergleichStrich6
+        '
+        Me.lblVergleichStrich6.Location = New System.Drawing.Point(475, 221)
+        Me.lblVergleichStrich6.Name = "lblVergleichStrich6"
+        Me.lblVergleichStrich6.Size = New System.Drawing.Size(8, 13)
+        Me.lblVergleichStrich6.TabIndex = 44
+        Me.lblVergleichStrich6.Tag = "VergleichVonBis"
+        Me.lblVergleichStrich6.Text = "-"
+        Me.lblVergleichStrich6.Visible = False
+        '
+        'txtVergleichBis6
+        '
+        Me.txtVergleichBis6.Location = New System.Drawing.Point(484, 218)
+        Me.txtVergleichBis6.Name = "txtVergleichBis6"
+        Me.txtVergleichBis6.Size = New System.Drawing.Size(63, 20)
+        Me.txtVergleichBis6.TabIndex = 43
+        Me.txtVergleichBis6.Tag = "VergleichVonBis"
+        Me.txtVergleichBis6.BelletraDataBoundProzentBox = False
+        Me.txtVergleichBis6.BelletraFormatEnabled = False
+        Me.txtVergleichBis6.BelletraFormatString = "#,##0.00"
+        Me.txtVergleichBis6.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
+        Me.txtVergleichBis6.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtVergleichBis6.BelletraOnFocusTextSelected = False
+        Me.txtVergleichBis6.BelletraProzentAusgabeAktivieren = False
+        Me.txtVergleichBis6.BelletraProzentText = "0,00000"
+        Me.txtVergleichBis6.BelletraSetDefaultValue = True
+        Me.txtVergleichBis6.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichBis6.Visible = False
+        '
+        'txtVergleichVon6
+        '
+        Me.txtVergleichVon6.Location = New System.Drawing.Point(412, 218)
+        Me.txtVergleichVon6.Name = "txtVergleichVon6"
+        Me.txtVergleichVon6.Size = New System.Drawing.Size(63, 20)
+        Me.txtVergleichVon6.TabIndex = 42
+        Me.txtVergleichVon6.Tag = "VergleichVonBis"
+        Me.txtVergleichVon6.BelletraDataBoundProzentBox = False
+        Me.txtVergleichVon6.BelletraFormatEnabled = False
+        Me.txtVergleichVon6.BelletraFormatString = "#,##0.00"
+        Me.txtVergleichVon6.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
+        Me.txtVergleichVon6.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtVergleichVon6.BelletraOnFocusTextSelected = False
+        Me.txtVergleichVon6.BelletraProzentAusgabeAktivieren = False
+        Me.txtVergleichVon6.BelletraProzentText = "0,00000"
+        Me.txtVergleichVon6.BelletraSetDefaultValue = True
+        Me.txtVergleichVon6.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichVon6.Visible = False
+        '
+        'lblVergleichStrich5
+        '
+        Me.lblVergleichStrich5.Location = New System.Drawing.Point(475, 194)
+        Me.lblVergleichStrich5.Name = "lblVergleichStrich5"
+        Me.lblVergleichStrich5.Size = New System.Drawing.Size(8, 13)
+        Me.lblVergleichStrich5.TabIndex = 41
+        Me.lblVergleichStrich5.Tag = "VergleichVonBis"
+        Me.lblVergleichStrich5.Text = "-"
+        Me.lblVergleichStrich5.Visible = False
+        '
+        'txtVergleichBis5
+        '
+        Me.txtVergleichBis5.Location = New System.Drawing.Point(484, 191)
+        Me.txtVergleichBis5.Name = "txtVergleichBis5"
+        Me.txtVergleichBis5.Size = New System.Drawing.Size(63, 20)
+        Me.txtVergleichBis5.TabIndex = 40
+        Me.txtVergleichBis5.Tag = "VergleichVonBis"
+        Me.txtVergleichBis5.BelletraDataBoundProzentBox = False
+        Me.txtVergleichBis5.BelletraFormatEnabled = False
+        Me.txtVergleichBis5.BelletraFormatString = "#,##0.00"
+        Me.txtVergleichBis5.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
+        Me.txtVergleichBis5.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtVergleichBis5.BelletraOnFocusTextSelected = False
+        Me.txtVergleichBis5.BelletraProzentAusgabeAktivieren = False
+        Me.txtVergleichBis5.BelletraProzentText = "0,00000"
+        Me.txtVergleichBis5.BelletraSetDefaultValue = True
+        Me.txtVergleichBis5.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichBis5.Visible = False
+        '
+        'txtVergleichVon5
+        '
+        Me.txtVergleichVon5.Location = New System.Drawing.Point(412, 191)
+        Me.txtVergleichVon5.Name = "txtVergleichVon5"
+        Me.txtVergleichVon5.Size = New System.Drawing.Size(63, 20)
+        Me.txtVergleichVon5.TabIndex = 39
+        Me.txtVergleichVon5.Tag = "VergleichVonBis"
+        Me.txtVergleichVon5.BelletraDataBoundProzentBox = False
+        Me.txtVergleichVon5.BelletraFormatEnabled = False
+        Me.txtVergleichVon5.BelletraFormatString = "#,##0.00"
+        Me.txtVergleichVon5.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
+        Me.txtVergleichVon5.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtVergleichVon5.BelletraOnFocusTextSelected = False
+        Me.txtVergleichVon5.BelletraProzentAusgabeAktivieren = False
+        Me.txtVergleichVon5.BelletraProzentText = "0,00000"
+        Me.txtVergleichVon5.BelletraSetDefaultValue = True
+        Me.txtVergleichVon5.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichVon5.Visible = False
+        '
+        'lblVergleichStrich4
+        '
+        Me.lblVergleichStrich4.Location = New System.Drawing.Point(475, 167)
+        Me.lblVergleichStrich4.Name = "lblVergleichStrich4"
+        Me.lblVergleichStrich4.Size = New System.Drawing.Size(8, 13)
+        Me.lblVergleichStrich4.TabIndex = 38
+        Me.lblVergleichStrich4.Tag = "VergleichVonBis"
+        Me.lblVergleichStrich4.Text = "-"
+        Me.lblVergleichStrich4.Visible = False
+        '
+        'txtVergleichBis4
+        '
+        Me.txtVergleichBis4.Location = New System.Drawing.Point(484, 164)
+        Me.txtVergleichBis4.Name = "txtVergleichBis4"
+        Me.txtVergleichBis4.Size = New System.Drawing.Size(63, 20)
+        Me.txtVergleichBis4.TabIndex = 37
+        Me.txtVergleichBis4.Tag = "VergleichVonBis"
+        Me.txtVergleichBis4.BelletraDataBoundProzentBox = False
+        Me.txtVergleichBis4.BelletraFormatEnabled = False
+        Me.txtVergleichBis4.BelletraFormatString = "#,##0.00"
+        Me.txtVergleichBis4.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
+        Me.txtVergleichBis4.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtVergleichBis4.BelletraOnFocusTextSelected = False
+        Me.txtVergleichBis4.BelletraProzentAusgabeAktivieren = False
+        Me.txtVergleichBis4.BelletraProzentText = "0,00000"
+        Me.txtVergleichBis4.BelletraSetDefaultValue = True
+        Me.txtVergleichBis4.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichBis4.Visible = False
+        '
+        'txtVergleichVon4
+        '
+        Me.txtVergleichVon4.Location = New System.Drawing.Point(412, 164)
+        Me.txtVergleichVon4.Name = "txtVergleichVon4"
+        Me.txtVergleichVon4.Size = New System.Drawing.Size(63, 20)
+        Me.txtVergleichVon4.TabIndex = 36
+        Me.txtVergleichVon4.Tag = "VergleichVonBis"
+        Me.txtVergleichVon4.BelletraDataBoundProzentBox = False
+        Me.txtVergleichVon4.BelletraFormatEnabled = False
+        Me.txtVergleichVon4.BelletraFormatString = "#,##0.00"
+        Me.txtVergleichVon4.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
+        Me.txtVergleichVon4.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtVergleichVon4.BelletraOnFocusTextSelected = False
+        Me.txtVergleichVon4.BelletraProzentAusgabeAktivieren = False
+        Me.txtVergleichVon4.BelletraProzentText = "0,00000"
+        Me.txtVergleichVon4.BelletraSetDefaultValue = True
+        Me.txtVergleichVon4.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichVon4.Visible = False
+        '
+        'lblVergleichStrich3
+        '
+        Me.lblVergleichStrich3.Location = New System.Drawing.Point(475, 140)
+        Me.lblVergleichStrich3.Name = "lblVergleichStrich3"
+        Me.lblVergleichStrich3.Size = New System.Drawing.Size(8, 13)
+        Me.lblVergleichStrich3.TabIndex = 35
+        Me.lblVergleichStrich3.Tag = "VergleichVonBis"
+        Me.lblVergleichStrich3.Text = "-"
+        Me.lblVergleichStrich3.Visible = False
+        '
+        'txtVergleichBis3
+        '
+        Me.txtVergleichBis3.Location = New System.Drawing.Point(484, 137)
+        Me.txtVergleichBis3.Name = "txtVergleichBis3"
+        Me.txtVergleichBis3.Size = New System.Drawing.Size(63, 20)
+        Me.txtVergleichBis3.TabIndex = 34
+        Me.txtVergleichBis3.Tag = "VergleichVonBis"
+        Me.txtVergleichBis3.BelletraDataBoundProzentBox = False
+        Me.txtVergleichBis3.BelletraFormatEnabled = False
+        Me.txtVergleichBis3.BelletraFormatString = "#,##0.00"
+        Me.txtVergleichBis3.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
+        Me.txtVergleichBis3.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtVergleichBis3.BelletraOnFocusTextSelected = False
+        Me.txtVergleichBis3.BelletraProzentAusgabeAktivieren = False
+        Me.txtVergleichBis3.BelletraProzentText = "0,00000"
+        Me.txtVergleichBis3.BelletraSetDefaultValue = True
+        Me.txtVergleichBis3.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichBis3.Visible = False
+        '
+        'txtVergleichVon3
+        '
+        Me.txtVergleichVon3.Location = New System.Drawing.Point(412, 137)
+        Me.txtVergleichVon3.Name = "txtVergleichVon3"
+        Me.txtVergleichVon3.Size = New System.Drawing.Size(63, 20)
+        Me.txtVergleichVon3.TabIndex = 33
+        Me.txtVergleichVon3.Tag = "VergleichVonBis"
+        Me.txtVergleichVon3.BelletraDataBoundProzentBox = False
+        Me.txtVergleichVon3.BelletraFormatEnabled = False
+        Me.txtVergleichVon3.BelletraFormatString = "#,##0.00"
+        Me.txtVergleichVon3.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
+        Me.txtVergleichVon3.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtVergleichVon3.BelletraOnFocusTextSelected = False
+        Me.txtVergleichVon3.BelletraProzentAusgabeAktivieren = False
+        Me.txtVergleichVon3.BelletraProzentText = "0,00000"
+        Me.txtVergleichVon3.BelletraSetDefaultValue = True
+        Me.txtVergleichVon3.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichVon3.Visible = False
+        '
+        'lblVergleichStrich2
+        '
+        Me.lblVergleichStrich2.Location = New System.Drawing.Point(475, 113)
+        Me.lblVergleichStrich2.Name = "lblVergleichStrich2"
+        Me.lblVergleichStrich2.Size = New System.Drawing.Size(8, 13)
+        Me.lblVergleichStrich2.TabIndex = 32
+        Me.lblVergleichStrich2.Tag = "VergleichVonBis"
+        Me.lblVergleichStrich2.Text = "-"
+        Me.lblVergleichStrich2.Visible = False
+        '
+        'txtVergleichBis2
+        '
+        Me.txtVergleichBis2.Location = New System.Drawing.Point(484, 110)
+        Me.txtVergleichBis2.Name = "txtVergleichBis2"
+        Me.txtVergleichBis2.Size = New System.Drawing.Size(63, 20)
+        Me.txtVergleichBis2.TabIndex = 31
+        Me.txtVergleichBis2.Tag = "VergleichVonBis"
+        Me.txtVergleichBis2.BelletraDataBoundProzentBox = False
+        Me.txtVergleichBis2.BelletraFormatEnabled = False
+        Me.txtVergleichBis2.BelletraFormatString = "#,##0.00"
+        Me.txtVergleichBis2.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
+        Me.txtVergleichBis2.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtVergleichBis2.BelletraOnFocusTextSelected = False
+        Me.txtVergleichBis2.BelletraProzentAusgabeAktivieren = False
+        Me.txtVergleichBis2.BelletraProzentText = "0,00000"
+        Me.txtVergleichBis2.BelletraSetDefaultValue = True
+        Me.txtVergleichBis2.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichBis2.Visible = False
+        '
+        'txtVergleichVon2
+        '
+        Me.txtVergleichVon2.Location = New System.Drawing.Point(412, 110)
+        Me.txtVergleichVon2.Name = "txtVergleichVon2"
+        Me.txtVergleichVon2.Size = New System.Drawing.Size(63, 20)
+        Me.txtVergleichVon2.TabIndex = 30
+        Me.txtVergleichVon2.Tag = "VergleichVonBis"
+        Me.txtVergleichVon2.BelletraDataBoundProzentBox = False
+        Me.txtVergleichVon2.BelletraFormatEnabled = False
+        Me.txtVergleichVon2.BelletraFormatString = "#,##0.00"
+        Me.txtVergleichVon2.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
+        Me.txtVergleichVon2.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtVergleichVon2.BelletraOnFocusTextSelected = False
+        Me.txtVergleichVon2.BelletraProzentAusgabeAktivieren = False
+        Me.txtVergleichVon2.BelletraProzentText = "0,00000"
+        Me.txtVergleichVon2.BelletraSetDefaultValue = True
+        Me.txtVergleichVon2.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichVon2.Visible = False
+        '
+        'lblVergleichStrich1
+        '
+        Me.lblVergleichStrich1.Location = New System.Drawing.Point(475, 86)
+        Me.lblVergleichStrich1.Name = "lblVergleichStrich1"
+        Me.lblVergleichStrich1.Size = New System.Drawing.Size(8, 13)
+        Me.lblVergleichStrich1.TabIndex = 29
+        Me.lblVergleichStrich1.Tag = "VergleichVonBis"
+        Me.lblVergleichStrich1.Text = "-"
+        Me.lblVergleichStrich1.Visible = False
+        '
+        'txtVergleichBis1
+        '
+        Me.txtVergleichBis1.Location = New System.Drawing.Point(484, 83)
+        Me.txtVergleichBis1.Name = "txtVergleichBis1"
+        Me.txtVergleichBis1.Size = New System.Drawing.Size(63, 20)
+        Me.txtVergleichBis1.TabIndex = 28
+        Me.txtVergleichBis1.Tag = "VergleichVonBis"
+        Me.txtVergleichBis1.BelletraDataBoundProzentBox = False
+        Me.txtVergleichBis1.BelletraFormatEnabled = False
+        Me.txtVergleichBis1.BelletraFormatString = "#,##0.00"
+        Me.txtVergleichBis1.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
+        Me.txtVergleichBis1.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtVergleichBis1.BelletraOnFocusTextSelected = False
+        Me.txtVergleichBis1.BelletraProzentAusgabeAktivieren = False
+        Me.txtVergleichBis1.BelletraProzentText = "0,00000"
+        Me.txtVergleichBis1.BelletraSetDefaultValue = True
+        Me.txtVergleichBis1.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichBis1.Visible = False
+        '
+        'txtVergleichVon1
+        '
+        Me.txtVergleichVon1.Location = New System.Drawing.Point(412, 83)
+        Me.txtVergleichVon1.Name = "txtVergleichVon1"
+        Me.txtVergleichVon1.Size = New System.Drawing.Size(63, 20)
+        Me.txtVergleichVon1.TabIndex = 27
+        Me.txtVergleichVon1.Tag = "VergleichVonBis"
+        Me.txtVergleichVon1.BelletraDataBoundProzentBox = False
+        Me.txtVergleichVon1.BelletraFormatEnabled = False
+        Me.txtVergleichVon1.BelletraFormatString = "#,##0.00"
+        Me.txtVergleichVon1.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
+        Me.txtVergleichVon1.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtVergleichVon1.BelletraOnFocusTextSelected = False
+        Me.txtVergleichVon1.BelletraProzentAusgabeAktivieren = False
+        Me.txtVergleichVon1.BelletraProzentText = "0,00000"
+        Me.txtVergleichVon1.BelletraSetDefaultValue = True
+        Me.txtVergleichVon1.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichVon1.Visible = False
+        '
+        'cmbVerknüpf6
+        '
+        Me.cmbVerknüpf6.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbVerknüpf6.FormattingEnabled = True
+        Me.cmbVerknüpf6.Location = New System.Drawing.Point(18, 218)
+        Me.cmbVerknüpf6.Name = "cmbVerknüpf6"
+        Me.cmbVerknüpf6.Size = New System.Drawing.Size(63, 21)
+        Me.cmbVerknüpf6.TabIndex = 26
+        '
+        'cmbVerknüpf5
+        '
+        Me.cmbVerknüpf5.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbVerknüpf5.FormattingEnabled = True
+        Me.cmbVerknüpf5.Location = New System.Drawing.Point(18, 191)
+        Me.cmbVerknüpf5.Name = "cmbVerknüpf5"
+        Me.cmbVerknüpf5.Size = New System.Drawing.Size(63, 21)
+        Me.cmbVerknüpf5.TabIndex = 25
+        '
+        'cmbVerknüpf4
+        '
+        Me.cmbVerknüpf4.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbVerknüpf4.FormattingEnabled = True
+        Me.cmbVerknüpf4.Location = New System.Drawing.Point(18, 164)
+        Me.cmbVerknüpf4.Name = "cmbVerknüpf4"
+        Me.cmbVerknüpf4.Size = New System.Drawing.Size(63, 21)
+        Me.cmbVerknüpf4.TabIndex = 24
+        '
+        'cmbVerknüpf3
+        '
+        Me.cmbVerknüpf3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbVerknüpf3.FormattingEnabled = True
+        Me.cmbVerknüpf3.Location = New System.Drawing.Point(18, 137)
+        Me.cmbVerknüpf3.Name = "cmbVerknüpf3"
+        Me.cmbVerknüpf3.Size = New System.Drawing.Size(63, 21)
+        Me.cmbVerknüpf3.TabIndex = 23
+        '
+        'cmbVerknüpf2
+        '
+        Me.cmbVerknüpf2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbVerknüpf2.FormattingEnabled = True
+        Me.cmbVerknüpf2.Location = New System.Drawing.Point(18, 110)
+        Me.cmbVerknüpf2.Name = "cmbVerknüpf2"
+        Me.cmbVerknüpf2.Size = New System.Drawing.Size(63, 21)
+        Me.cmbVerknüpf2.TabIndex = 22
+        '
+        'txtVergleichMit6
+        '
+        Me.txtVergleichMit6.Location = New System.Drawing.Point(412, 219)
+        Me.txtVergleichMit6.Name = "txtVergleichMit6"
+        Me.txtVergleichMit6.Size = New System.Drawing.Size(135, 20)
+        Me.txtVergleichMit6.TabIndex = 21
+        Me.txtVergleichMit6.Tag = "VergleichStandard"
+        Me.txtVergleichMit6.BelletraDataBoundProzentBox = False
+        Me.txtVergleichMit6.BelletraFormatEnabled = False
+        Me.txtVergleichMit6.BelletraFormatString = "#,##0.00"
+        Me.txtVergleichMit6.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
+        Me.txtVergleichMit6.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtVergleichMit6.BelletraOnFocusTextSelected = False
+        Me.txtVergleichMit6.BelletraProzentAusgabeAktivieren = False
+        Me.txtVergleichMit6.BelletraProzentText = "0,00000"
+        Me.txtVergleichMit6.BelletraSetDefaultValue = True
+        Me.txtVergleichMit6.BelletraWinContextMenuEnabled = True
+        '
+        'cmbVergleich6
+        '
+        Me.cmbVergleich6.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbVergleich6.FormattingEnabled = True
+        Me.cmbVergleich6.Location = New System.Drawing.Point(250, 218)
+        Me.cmbVergleich6.Name = "cmbVergleich6"
+        Me.cmbVergleich6.Size = New System.Drawing.Size(147, 21)
+        Me.cmbVergleich6.TabIndex = 20
+        '
+        'cmbFeld6
+        '
+        Me.cmbFeld6.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbFeld6.FormattingEnabled = True
+        Me.cmbFeld6.Location = New System.Drawing.Point(87, 218)
+        Me.cmbFeld6.Name = "cmbFeld6"
+        Me.cmbFeld6.Size = New System.Drawing.Size(147, 21)
+        Me.cmbFeld6.TabIndex = 19
+        '
+        'txtVergleichMit5
+        '
+        Me.txtVergleichMit5.Location = New System.Drawing.Point(412, 192)
+        Me.txtVergleichMit5.Name = "txtVergleichMit5"
+        Me.txtVergleichMit5.Size = New System.Drawing.Size(135, 20)
+        Me.txtVergleichMit5.TabIndex = 18
+        Me.txtVergleichMit5.Tag = "VergleichStandard"
+        Me.txtVergleichMit5.BelletraDataBoundProzentBox = False
+        Me.txtVergleichMit5.BelletraFormatEnabled = False
+        Me.txtVergleichMit5.BelletraFormatString = "#,##0.00"
+        Me.txtVergleichMit5.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
+        Me.txtVergleichMit5.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtVergleichMit5.BelletraOnFocusTextSelected = False
+        Me.txtVergleichMit5.BelletraProzentAusgabeAktivieren = False
+        Me.txtVergleichMit5.BelletraProzentText = "0,00000"
+        Me.txtVergleichMit5.BelletraSetDefaultValue = True
+        Me.txtVergleichMit5.BelletraWinContextMenuEnabled = True
+        '
+        'cmbVergleich5
+        '
+        Me.cmbVergleich5.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbVergleich5.FormattingEnabled = True
+        Me.cmbVergleich5.Location = New System.Drawing.Point(250, 191)
+        Me.cmbVergleich5.Name = "cmbVergleich5"
+        Me.cmbVergleich5.Size = New System.Drawing.Size(147, 21)
+        Me.cmbVergleich5.TabIndex = 17
+        '
+        'cmbFeld5
+        '
+        Me.cmbFeld5.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbFeld5.FormattingEnabled = True
+        Me.cmbFeld5.Location = New System.Drawing.Point(87, 191)
+        Me.cmbFeld5.Name = "cmbFeld5"
+        Me.cmbFeld5.Size = New System.Drawing.Size(147, 21)
+        Me.cmbFeld5.TabIndex = 16
+        '
+        'txtVergleichMit4
+        '
+        Me.txtVergleichMit4.Location = New System.Drawing.Point(412, 165)
+        Me.txtVergleichMit4.Name = "txtVergleichMit4"
+        Me.txtVergleichMit4.Size = New System.Drawing.Size(135, 20)
+        Me.txtVergleichMit4.TabIndex = 15
+        Me.txtVergleichMit4.Tag = "VergleichStandard"
+        Me.txtVergleichMit4.BelletraDataBoundProzentBox = False
+        Me.txtVergleichMit4.BelletraFormatEnabled = False
+        Me.txtVergleichMit4.BelletraFormatString = "#,##0.00"
+        Me.txtVergleichMit4.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
+        Me.txtVergleichMit4.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtVergleichMit4.BelletraOnFocusTextSelected = False
+        Me.txtVergleichMit4.BelletraProzentAusgabeAktivieren = False
+        Me.txtVergleichMit4.BelletraProzentText = "0,00000"
+        Me.txtVergleichMit4.BelletraSetDefaultValue = True
+        Me.txtVergleichMit4.BelletraWinContextMenuEnabled = True
+        '
+        'cmbVergleich4
+        '
+        Me.cmbVergleich4.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbVergleich4.FormattingEnabled = True
+        Me.cmbVergleich4.Location = New System.Drawing.Point(250, 164)
+        Me.cmbVergleich4.Name = "cmbVergleich4"
+        Me.cmbVergleich4.Size = New System.Drawing.Size(147, 21)
+        Me.cmbVergleich4.TabIndex = 14
+        '
+        'cmbFeld4
+        '
+        Me.cmbFeld4.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbFeld4.FormattingEnabled = True
+        Me.cmbFeld4.Location = New System.Drawing.Point(87, 164)
+        Me.cmbFeld4.Name = "cmbFeld4"
+        Me.cmbFeld4.Size = New System.Drawing.Size(147, 21)
+        Me.cmbFeld4.TabIndex = 13
+        '
+        'txtVergleichMit3
+        '
+        Me.txtVergleichMit3.Location = New System.Drawing.Point(412, 138)
+        Me.txtVergleichMit3.Name = "txtVergleichMit3"
+        Me.txtVergleichMit3.Size = New System.Drawing.Size(135, 20)
+        Me.txtVergleichMit3.TabIndex = 12
+        Me.txtVergleichMit3.Tag = "VergleichStandard"
+        Me.txtVergleichMit3.BelletraDataBoundProzentBox = False
+        Me.txtVergleichMit3.BelletraFormatEnabled = False
+        Me.txtVergleichMit3.BelletraFormatString = "#,##0.00"
+        Me.txtVergleichMit3.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
+        Me.txtVergleichMit3.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtVergleichMit3.BelletraOnFocusTextSelected = False
+        Me.txtVergleichMit3.BelletraProzentAusgabeAktivieren = False
+        Me.txtVergleichMit3.BelletraProzentText = "0,00000"
+        Me.txtVergleichMit3.BelletraSetDefaultValue = True
+        Me.txtVergleichMit3.BelletraWinContextMenuEnabled = True
+        '
+        'cmbVergleich3
+        '
+        Me.cmbVergleich3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbVergleich3.FormattingEnabled = True
+        Me.cmbVergleich3.Location = New System.Drawing.Point(250, 137)
+        Me.cmbVergleich3.Name = "cmbVergleich3"
+        Me.cmbVergleich3.Size = New System.Drawing.Size(147, 21)
+        Me.cmbVergleich3.TabIndex = 11
+        '
+        'cmbFeld3
+        '
+        Me.cmbFeld3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbFeld3.FormattingEnabled = True
+        Me.cmbFeld3.Location = New System.Drawing.Point(87, 137)
+        Me.cmbFeld3.Name = "cmbFeld3"
+        Me.cmbFeld3.Size = New System.Drawing.Size(147, 21)
+        Me.cmbFeld3.TabIndex = 10
+        '
+        'txtVergleichMit2
+        '
+        Me.txtVergleichMit2.Location = New System.Drawing.Point(412, 111)
+        Me.txtVergleichMit2.Name = "txtVergleichMit2"
+        Me.txtVergleichMit2.Size = New System.Drawing.Size(135, 20)
+        Me.txtVergleichMit2.TabIndex = 9
+        Me.txtVergleichMit2.Tag = "VergleichStandard"
+        Me.txtVergleichMit2.BelletraDataBoundProzentBox = False
+        Me.txtVergleichMit2.BelletraFormatEnabled = False
+        Me.txtVergleichMit2.BelletraFormatString = "#,##0.00"
+        Me.txtVergleichMit2.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
+        Me.txtVergleichMit2.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtVergleichMit2.BelletraOnFocusTextSelected = False
+        Me.txtVergleichMit2.BelletraProzentAusgabeAktivieren = False
+        Me.txtVergleichMit2.BelletraProzentText = "0,00000"
+        Me.txtVergleichMit2.BelletraSetDefaultValue = True
+        Me.txtVergleichMit2.BelletraWinContextMenuEnabled = True
+        '
+        'cmbVergleich2
+        '
+        Me.cmbVergleich2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbVergleich2.FormattingEnabled = True
+        Me.cmbVergleich2.Location = New System.Drawing.Point(250, 110)
+        Me.cmbVergleich2.Name = "cmbVergleich2"
+        Me.cmbVergleich2.Size = New System.Drawing.Size(147, 21)
+        Me.cmbVergleich2.TabIndex = 8
+        '
+        'cmbFeld2
+        '
+        Me.cmbFeld2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbFeld2.FormattingEnabled = True
+        Me.cmbFeld2.Location = New System.Drawing.Point(87, 110)
+        Me.cmbFeld2.Name = "cmbFeld2"
+        Me.cmbFeld2.Size = New System.Drawing.Size(147, 21)
+        Me.cmbFeld2.TabIndex = 7
+        '
+        'txtVergleichMit1
+        '
+        Me.txtVergleichMit1.Location = New System.Drawing.Point(412, 84)
+        Me.txtVergleichMit1.Name = "txtVergleichMit1"
+        Me.txtVergleichMit1.Size = New System.Drawing.Size(135, 20)
+        Me.txtVergleichMit1.TabIndex = 6
+        Me.txtVergleichMit1.Tag = "VergleichStandard"
+        Me.txtVergleichMit1.BelletraDataBoundProzentBox = False
+        Me.txtVergleichMit1.BelletraFormatEnabled = False
+        Me.txtVergleichMit1.BelletraFormatString = "#,##0.00"
+        Me.txtVergleichMit1.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
+        Me.txtVergleichMit1.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtVergleichMit1.BelletraOnFocusTextSelected = False
+        Me.txtVergleichMit1.BelletraProzentAusgabeAktivieren = False
+        Me.txtVergleichMit1.BelletraProzentText = "0,00000"
+        Me.txtVergleichMit1.BelletraSetDefaultValue = True
+        Me.txtVergleichMit1.BelletraWinContextMenuEnabled = True
+        '
+        'cmbVergleich1
+        '
+        Me.cmbVergleich1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbVergleich1.FormattingEnabled = True
+        Me.cmbVergleich1.Location = New System.Drawing.Point(250, 83)
+        Me.cmbVergleich1.Name = "cmbVergleich1"
+        Me.cmbVergleich1.Size = New System.Drawing.Size(147, 21)
+        Me.cmbVergleich1.TabIndex = 5
+        '
+        'cmbFeld1
+        '
+        Me.cmbFeld1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbFeld1.FormattingEnabled = True
+        Me.cmbFeld1.Location = New System.Drawing.Point(87, 83)
+        Me.cmbFeld1.Name = "cmbFeld1"
+        Me.cmbFeld1.Size = New System.Drawing.Size(147, 21)
+        Me.cmbFeld1.TabIndex = 4
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(247, 60)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(51, 13)
+        Me.Label3.TabIndex = 3
+        Me.Label3.Text = "Vergleich"
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(84, 60)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(27, 13)
+        Me.Label2.TabIndex = 2
+        Me.Label2.Text = "Feld"
+        '
+        'cmbGruppe
+        '
+        Me.cmbGruppe.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbGruppe.FormattingEnabled = True
+        Me.cmbGruppe.Location = New System.Drawing.Point(87, 19)
+        Me.cmbGruppe.Name = "cmbGruppe"
+        Me.cmbGruppe.Size = New System.Drawing.Size(147, 21)
+        Me.cmbGruppe.TabIndex = 1
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(39, 22)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(42, 13)
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = "Gruppe"
+        '
+        'TabSortieren
+        '
+        Me.TabSortieren.Controls.Add(Me.grpSortierenDannNach)
+        Me.TabSortieren.Controls.Add(Me.grpSortierenNach)
+        Me.TabSortieren.Location = New System.Drawing.Point(4, 22)
+        Me.TabSortieren.Name = "TabSortieren"
+        Me.TabSortieren.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabSortieren.Size = New System.Drawing.Size(577, 262)
+        Me.TabSortieren.TabIndex = 1
+        Me.TabSortieren.Text = "Sortierung"
+        Me.TabSortieren.UseVisualStyleBackColor = True
+        '
+        'grpSortierenDannNach
+        '
+        Me.grpSortierenDannNach.Controls.Add(Me.radSortDannNachAbsteigend)
+        Me.grpSortierenDannNach.Controls.Add(Me.radSortDannNachAufsteigend)
+        Me.grpSortierenDannNach.Controls.Add(Me.cmbSortierenDannNach)
+        Me.grpSortierenDannNach.Controls.Add(Me.Label5)
+        Me.grpSortierenDannNach.Location = New System.Drawing.Point(20, 86)
+        Me.grpSortierenDannNach.Name = "grpSortierenDannNach"
+        Me.grpSortierenDannNach.Size = New System.Drawing.Size(355, 62)
+        Me.grpSortierenDannNach.TabIndex = 5
+        Me.grpSortierenDannNach.TabStop = False
+        Me.grpSortierenDannNach.Text = "dann nach"
+        Me.grpSortierenDannNach.BelletraScalingEnabled = True
+        '
+        'radSortDannNachAbsteigend
+        '
+        Me.radSortDannNachAbsteigend.AutoSize = True
+        Me.radSortDannNachAbsteigend.Location = New System.Drawing.Point(244, 37)
+        Me.radSortDannNachAbsteigend.Name = "radSortDannNachAbsteigend"
+        Me.radSortDannNachAbsteigend.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.radSortDannNachAbsteigend.Size = New System.Drawing.Size(78, 17)
+        Me.radSortDannNachAbsteigend.TabIndex = 5
+        Me.radSortDannNachAbsteigend.TabStop = True
+        Me.radSortDannNachAbsteigend.Text = "Absteigend"
+        Me.radSortDannNachAbsteigend.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.radSortDannNachAbsteigend.UseVisualStyleBackColor = True
+        Me.radSortDannNachAbsteigend.BelletraRadionButtonValue = 1
+        '
+        'radSortDannNachAufsteigend
+        '
+        Me.radSortDannNachAufsteigend.AutoSize = True
+        Me.radSortDannNachAufsteigend.Checked = True
+        Me.radSortDannNachAufsteigend.Location = New System.Drawing.Point(241, 14)
+        Me.radSortDannNachAufsteigend.Name = "radSortDannNachAufsteigend"
+        Me.radSortDannNachAufsteigend.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.radSortDannNachAufsteigend.Size = New System.Drawing.Size(81, 17)
+        Me.radSortDannNachAufsteigend.TabIndex = 4
+        Me.radSortDannNachAufsteigend.TabStop = True
+        Me.radSortDannNachAufsteigend.Text = "Aufsteigend"
+        Me.radSortDannNachAufsteigend.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.radSortDannNachAufsteigend.UseVisualStyleBackColor = True
+        Me.radSortDannNachAufsteigend.BelletraRadionButtonValue = 0
+        '
+        'cmbSortierenDannNach
+        '
+        Me.cmbSortierenDannNach.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbSortierenDannNach.FormattingEnabled = True
+        Me.cmbSortierenDannNach.Location = New System.Drawing.Point(54, 24)
+        Me.cmbSortierenDannNach.Name = "cmbSortierenDannNach"
+        Me.cmbSortierenDannNach.Size = New System.Drawing.Size(147, 21)
+        Me.cmbSortierenDannNach.TabIndex = 2
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Location = New System.Drawing.Point(21, 27)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(27, 13)
+        Me.Label5.TabIndex = 3
+        Me.Label5.Text = "Feld"
+        '
+        'grpSortierenNach
+        '
+        Me.grpSortierenNach.Controls.Add(Me.radSortNachAbsteigend)
+        Me.grpSortierenNach.Controls.Add(Me.radSortNachAufsteigend)
+        Me.grpSortierenNach.Controls.Add(Me.cmbSortierenNachFeld)
+        Me.grpSortierenNach.Controls.Add(Me.Label4)
+        Me.grpSortierenNach.Location = New System.Drawing.Point(20, 18)
+        Me.grpSortierenNach.Name = "grpSortierenNach"
+        Me.grpSortierenNach.Size = New System.Drawing.Size(355, 62)
+        Me.grpSortierenNach.TabIndex = 4
+        Me.grpSortierenNach.TabStop = False
+        Me.grpSortierenNach.Text = "Sortieren nach"
+        Me.grpSortierenNach.BelletraScalingEnabled = True
+        '
+        'radSortNachAbsteigend
+        '
+        Me.radSortNachAbsteigend.AutoSize = True
+        Me.radSortNachAbsteigend.Location = New System.Drawing.Point(244, 37)
+        Me.radSortNachAbsteigend.Name = "radSortNachAbsteigend"
+        Me.radSortNachAbsteigend.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.radSortNachAbsteigend.Size = New System.Drawing.Size(78, 17)
+        Me.radSortNachAbsteigend.TabIndex = 5
+        Me.radSortNachAbsteigend.TabStop = True
+        Me.radSortNachAbsteigend.Text = "Absteigend"
+        Me.radSortNachAbsteigend.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.radSortNachAbsteigend.UseVisualStyleBackColor = True
+        Me.radSortNachAbsteigend.BelletraRadionButtonValue = 1
+        '
+        'radSortNachAufsteigend
+        '
+        Me.radSortNachAufsteigend.AutoSize = True
+        Me.radSortNachAufsteigend.Checked = True
+        Me.radSortNachAufsteigend.Location = New System.Drawing.Point(241, 14)
+        Me.radSortNachAufsteigend.Name = "radSortNachAufsteigend"
+        Me.radSortNachAufsteigend.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.radSortNachAufsteigend.Size = New System.Drawing.Size(81, 17)
+        Me.radSortNachAufsteigend.TabIndex = 4
+        Me.radSortNachAufsteigend.TabStop = True
+        Me.radSortNachAufsteigend.Text = "Aufsteigend"
+        Me.radSortNachAufsteigend.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.radSortNachAufsteigend.UseVisualStyleBackColor = True
+        Me.radSortNachAufsteigend.BelletraRadionButtonValue = 0
+        '
+        'cmbSortierenNachFeld
+        '
+        Me.cmbSortierenNachFeld.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbSortierenNachFeld.FormattingEnabled = True
+        Me.cmbSortierenNachFeld.Location = New System.Drawing.Point(54, 24)
+        Me.cmbSortierenNachFeld.Name = "cmbSortierenNachFeld"
+        Me.cmbSortierenNachFeld.Size = New System.Drawing.Size(147, 21)
+        Me.cmbSortierenNachFeld.TabIndex = 2
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(21, 27)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(27, 13)
+        Me.Label4.TabIndex = 3
+        Me.Label4.Text = "Feld"
+        '
+        'TabUmsatz
+        '
+        Me.TabUmsatz.Controls.Add(Me.check_LSUmsatz)
+        Me.TabUmsatz.Controls.Add(Me.check_RGUmsatz)
+        Me.TabUmsatz.Controls.Add(Me.check_KasseUmsatz)
+        Me.TabUmsatz.Controls.Add(Me.BelletraGroupBox2)
+        Me.TabUmsatz.Controls.Add(Me.BelletraGroupBox1)
+        Me.TabUmsatz.Location = New System.Drawing.Point(4, 22)
+        Me.TabUmsatz.Name = "TabUmsatz"
+        Me.TabUmsatz.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabUmsatz.Size = New System.Drawing.Size(577, 262)
+        Me.TabUmsatz.TabIndex = 2
+        Me.TabUmsatz.Text = "Umsatz"
+        Me.TabUmsatz.UseVisualStyleBackColor = True
+        Me.TabUmsatz.Visible = False
+        '
+        'check_LSUmsatz
+        '
+        Me.check_LSUmsatz.AutoSize = True
+        Me.check_LSUmsatz.Location = New System.Drawing.Point(23, 216)
+        Me.check_LSUmsatz.Margin = New System.Windows.Forms.Padding(2)
+        Me.check_LSUmsatz.Name = "check_LSUmsatz"
+        Me.check_LSUmsatz.Size = New System.Drawing.Size(132, 17)
+        Me.check_LSUmsatz.TabIndex = 65
+        Me.check_LSUmsatz.Text = "mit Lieferscheinumsatz"
+        Me.check_LSUmsatz.UseVisualStyleBackColor = True
+        '
+        'check_RGUmsatz
+        '
+        Me.check_RGUmsatz.AutoSize = True
+        Me.check_RGUmsatz.Location = New System.Drawing.Point(23, 196)
+        Me.check_RGUmsatz.Margin = New System.Windows.Forms.Padding(2)
+        Me.check_RGUmsatz.Name = "check_RGUmsatz"
+        Me.check_RGUmsatz.Size = New System.Drawing.Size(130, 17)
+        Me.check_RGUmsatz.TabIndex = 64
+        Me.check_RGUmsatz.Text = "mit Rechnungsumsatz"
+        Me.check_RGUmsatz.UseVisualStyleBackColor = True
+        '
+        'check_KasseUmsatz
+        '
+        Me.check_KasseUmsatz.AutoSize = True
+        Me.check_KasseUmsatz.Location = New System.Drawing.Point(23, 177)
+        Me.check_KasseUmsatz.Margin = New System.Windows.Forms.Padding(2)
+        Me.check_KasseUmsatz.Name = "check_KasseUmsatz"
+        Me.check_KasseUmsatz.Size = New System.Drawing.Size(110, 17)
+        Me.check_KasseUmsatz.TabIndex = 63
+        Me.check_KasseUmsatz.Text = "mit Kassenumsatz"
+        Me.check_KasseUmsatz.UseVisualStyleBackColor = True
+        '
+        'BelletraGroupBox2
+        '
+        Me.BelletraGroupBox2.Controls.Add(Me.ctlEingRechDatum)
+        Me.BelletraGroupBox2.Controls.Add(Me.Label13)
+        Me.BelletraGroupBox2.Controls.Add(Me.dtpRechDatumBis)
+        Me.BelletraGroupBox2.Controls.Add(Me.dtpRechDatumVon)
+        Me.BelletraGroupBox2.Location = New System.Drawing.Point(23, 82)
+        Me.BelletraGroupBox2.Name = "BelletraGroupBox2"
+        Me.BelletraGroupBox2.Size = New System.Drawing.Size(327, 79)
+        Me.BelletraGroupBox2.TabIndex = 62
+        Me.BelletraGroupBox2.TabStop = False
+        Me.BelletraGroupBox2.Text = "Datum"
+        Me.BelletraGroupBox2.BelletraScalingEnabled = True
+        '
+        'ctlEingRechDatum
+        '
+        Me.ctlEingRechDatum.CtlEingrenzDtpBis = Me.dtpRechDatumBis
+        Me.ctlEingRechDatum.CtlEingrenzDtpVon = Me.dtpRechDatumVon
+        Me.ctlEingRechDatum.FormattingEnabled = True
+        Me.ctlEingRechDatum.Items.AddRange(New Object() {"Eingrenzung", "Heute", "Aktueller Monat", "Letzter Monat", "Aktuelles Jahr", "Letztes Jahr", "1. Quartal", "2. Quartal", "3. Quartal", "4. Quartal"})
+        Me.ctlEingRechDatum.Location = New System.Drawing.Point(15, 19)
+        Me.ctlEingRechDatum.Name = "ctlEingRechDatum"
+        Me.ctlEingRechDatum.Size = New System.Drawing.Size(121, 21)
+        Me.ctlEingRechDatum.TabIndex = 60
+        '
+        'dtpRechDatumBis
+        '
+        Me.dtpRechDatumBis.CustomFormat = "ddd, dd.MM.yyyy"
+        Me.dtpRechDatumBis.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.dtpRechDatumBis.Location = New System.Drawing.Point(158, 49)
+        Me.dtpRechDatumBis.Name = "dtpRechDatumBis"
+        Me.dtpRechDatumBis.Size = New System.Drawing.Size(121, 20)
+        Me.dtpRechDatumBis.TabIndex = 57
+        Me.dtpRechDatumBis.Value = New Date(2022, 11, 17, 0, 0, 0, 0)
+        Me.dtpRechDatumBis.ValueChangedCallback = Nothing
+        Me.dtpRechDatumBis.BelletraDateTimePickerLevel = Belletra.Controls.BelletraDateTimePicker.BelletraDateTimeLevel.BelletraDateTimeLevelDefault
+        '
+        'dtpRechDatumVon
+        '
+        Me.dtpRechDatumVon.CustomFormat = "ddd, dd.MM.yyyy"
+        Me.dtpRechDatumVon.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.dtpRechDatumVon.Location = New System.Drawing.Point(15, 49)
+        Me.dtpRechDatumVon.Name = "dtpRechDatumVon"
+        Me.dtpRechDatumVon.Size = New System.Drawing.Size(121, 20)
+        Me.dtpRechDatumVon.TabIndex = 56
+        Me.dtpRechDatumVon.Value = New Date(2022, 11, 17, 0, 0, 0, 0)
+        Me.dtpRechDatumVon.ValueChangedCallback = Nothing
+        Me.dtpRechDatumVon.BelletraDateTimePickerLevel = Belletra.Controls.BelletraDateTimePicker.BelletraDateTimeLevel.BelletraDateTimeLevelDefault
+        '
+        'Label13
+        '
+        Me.Label13.AutoSize = True
+        Me.Label13.Location = New System.Drawing.Point(142, 53)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Size = New System.Drawing.Size(10, 13)
+        Me.Label13.TabIndex = 59
+        Me.Label13.Text = "-"
+        '
+        'BelletraGroupBox1
+        '
+        Me.BelletraGroupBox1.Controls.Add(Me.txtUmsatzNettoVon)
+        Me.BelletraGroupBox1.Controls.Add(Me.txtUmsatzNettoBis)
+        Me.BelletraGroupBox1.Controls.Add(Me.Label9)
+        Me.BelletraGroupBox1.Location = New System.Drawing.Point(23, 20)
+        Me.BelletraGroupBox1.Name = "BelletraGroupBox1"
+        Me.BelletraGroupBox1.Size = New System.Drawing.Size(327, 56)
+        Me.BelletraGroupBox1.TabIndex = 61
+        Me.BelletraGroupBox1.TabStop = False
+        Me.BelletraGroupBox1.Text = "Netto"
+        Me.BelletraGroupBox1.BelletraScalingEnabled = True
+        '
+        'txtUmsatzNettoVon
+        '
+        Me.txtUmsatzNettoVon.Location = New System.Drawing.Point(15, 19)
+        Me.txtUmsatzNettoVon.Name = "txtUmsatzNettoVon"
+        Me.txtUmsatzNettoVon.Size = New System.Drawing.Size(121, 20)
+        Me.txtUmsatzNettoVon.TabIndex = 0
+        Me.txtUmsatzNettoVon.Text = "0,00"
+        Me.txtUmsatzNettoVon.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtUmsatzNettoVon.BelletraDataBoundProzentBox = False
+        Me.txtUmsatzNettoVon.BelletraFormatEnabled = True
+        Me.txtUmsatzNettoVon.BelletraFormatString = "#,##0.00"
+        Me.txtUmsatzNettoVon.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
+        Me.txtUmsatzNettoVon.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtUmsatzNettoVon.BelletraOnFocusTextSelected = False
+        Me.txtUmsatzNettoVon.BelletraProzentAusgabeAktivieren = False
+        Me.txtUmsatzNettoVon.BelletraProzentText = "0,00000"
+        Me.txtUmsatzNettoVon.BelletraSetDefaultValue = True
+        Me.txtUmsatzNettoVon.BelletraWinContextMenuEnabled = True
+        '
+        'txtUmsatzNettoBis
+        '
+        Me.txtUmsatzNettoBis.Location = New System.Drawing.Point(158, 19)
+        Me.txtUmsatzNettoBis.Name = "txtUmsatzNettoBis"
+        Me.txtUmsatzNettoBis.Size = New System.Drawing.Size(121, 20)
+        Me.txtUmsatzNettoBis.TabIndex = 1
+        Me.txtUmsatzNettoBis.Text = "0,00"
+        Me.txtUmsatzNettoBis.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtUmsatzNettoBis.BelletraDataBoundProzentBox = False
+        Me.txtUmsatzNettoBis.BelletraFormatEnabled = True
+        Me.txtUmsatzNettoBis.BelletraFormatString = "#,##0.00"
+        Me.txtUmsatzNettoBis.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
+        Me.txtUmsatzNettoBis.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtUmsatzNettoBis.BelletraOnFocusTextSelected = False
+        Me.txtUmsatzNettoBis.BelletraProzentAusgabeAktivieren = False
+        Me.txtUmsatzNettoBis.BelletraProzentText = "0,00000"
+        Me.txtUmsatzNettoBis.BelletraSetDefaultValue = True
+        Me.txtUmsatzNettoBis.BelletraWinContextMenuEnabled = True
+        '
+        'Label9
+        '
+        Me.Label9.AutoSize = True
+        Me.Label9.Location = New System.Drawing.Point(142, 22)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(10, 13)
+        Me.Label9.TabIndex = 7
+        Me.Label9.Text = "-"
+        '
+        'TabInteressen
+        '
+        Me.TabInteressen.Controls.Add(Me.grpInteressen)
+        Me.TabInteressen.Location = New System.Drawing.Point(4, 22)
+        Me.TabInteressen.Name = "TabInteressen"
+        Me.TabInteressen.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabInteressen.Size = New System.Drawing.Size(577, 262)
+        Me.TabInteressen.TabIndex = 3
+        Me.TabInteressen.Text = "Interessen"
+        Me.TabInteressen.UseVisualStyleBackColor = True
+        '
+        'grpInteressen
+        '
+        Me.grpInteressen.Controls.Add(Me.cmbInteresseVerknpf1)
+        Me.grpInteressen.Controls.Add(Me.cmbInteresseVerknpf4)
+        Me.grpInteressen.Controls.Add(Me.cmbInteresse4)
+        Me.grpInteressen.Controls.Add(Me.cmbInteresseVerknpf3)
+        Me.grpInteressen.Controls.Add(Me.cmbInteresseVerknpf2)
+        Me.grpInteressen.Controls.Add(Me.cmbInteresse3)
+        Me.grpInteressen.Controls.Add(Me.cmbInteresse2)
+        Me.grpInteressen.Controls.Add(Me.cmbInteresse1)
+        Me.grpInteressen.Location = New System.Drawing.Point(19, 19)
+        Me.grpInteressen.Name = "grpInteressen"
+        Me.grpInteressen.Size = New System.Drawing.Size(251, 149)
+        Me.grpInteressen.TabIndex = 30
+        Me.grpInteressen.TabStop = False
+        Me.grpInteressen.Text = "Interessensgebiete"
+        Me.grpInteressen.BelletraScalingEnabled = True
+        '
+        'cmbInteresseVerknpf1
+        '
+        Me.cmbInteresseVerknpf1.BackColor = System.Drawing.Color.Red
+        Me.cmbInteresseVerknpf1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbInteresseVerknpf1.FormattingEnabled = True
+        Me.cmbInteresseVerknpf1.Location = New System.Drawing.Point(14, 23)
+        Me.cmbInteresseVerknpf1.Name = "cmbInteresseVerknpf1"
+        Me.cmbInteresseVerknpf1.Size = New System.Drawing.Size(63, 21)
+        Me.cmbInteresseVerknpf1.TabIndex = 46
+        Me.cmbInteresseVerknpf1.Visible = False
+        '
+        'cmbInteresseVerknpf4
+        '
+        Me.cmbInteresseVerknpf4.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbInteresseVerknpf4.FormattingEnabled = True
+        Me.cmbInteresseVerknpf4.Location = New System.Drawing.Point(14, 104)
+        Me.cmbInteresseVerknpf4.Name = "cmbInteresseVerknpf4"
+        Me.cmbInteresseVerknpf4.Size = New System.Drawing.Size(63, 21)
+        Me.cmbInteresseVerknpf4.TabIndex = 36
+        '
+        'cmbInteresse4
+        '
+        Me.cmbInteresse4.DropDownHeight = 250
+        Me.cmbInteresse4.DropDownWidth = 250
+        Me.cmbInteresse4.FormattingEnabled = True
+        Me.cmbInteresse4.IntegralHeight = False
+        Me.cmbInteresse4.Location = New System.Drawing.Point(83, 104)
+        Me.cmbInteresse4.Name = "cmbInteresse4"
+        Me.cmbInteresse4.Size = New System.Drawing.Size(147, 21)
+        Me.cmbInteresse4.TabIndex = 35
+        '
+        'cmbInteresseVerknpf3
+        '
+        Me.cmbInteresseVerknpf3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbInteresseVerknpf3.FormattingEnabled = True
+        Me.cmbInteresseVerknpf3.Location = New System.Drawing.Point(14, 77)
+        Me.cmbInteresseVerknpf3.Name = "cmbInteresseVerknpf3"
+        Me.cmbInteresseVerknpf3.Size = New System.Drawing.Size(63, 21)
+        Me.cmbInteresseVerknpf3.TabIndex = 34
+        '
+        'cmbInteresseVerknpf2
+        '
+        Me.cmbInteresseVerknpf2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbInteresseVerknpf2.FormattingEnabled = True
+        Me.cmbInteresseVerknpf2.Location = New System.Drawing.Point(14, 50)
+        Me.cmbInteresseVerknpf2.Name = "cmbInteresseVerknpf2"
+        Me.cmbInteresseVerknpf2.Size = New System.Drawing.Size(63, 21)
+        Me.cmbInteresseVerknpf2.TabIndex = 33
+        '
+        'cmbInteresse3
+        '
+        Me.cmbInteresse3.DropDownHeight = 250
+        Me.cmbInteresse3.DropDownWidth = 250
+        Me.cmbInteresse3.FormattingEnabled = True
+        Me.cmbInteresse3.IntegralHeight = False
+        Me.cmbInteresse3.Location = New System.Drawing.Point(83, 77)
+        Me.cmbInteresse3.Name = "cmbInteresse3"
+        Me.cmbInteresse3.Size = New System.Drawing.Size(147, 21)
+        Me.cmbInteresse3.TabIndex = 32
+        '
+        'cmbInteresse2
+        '
+        Me.cmbInteresse2.DropDownHeight = 250
+        Me.cmbInteresse2.DropDownWidth = 250
+        Me.cmbInteresse2.FormattingEnabled = True
+        Me.cmbInteresse2.IntegralHeight = False
+        Me.cmbInteresse2.Location = New System.Drawing.Point(83, 50)
+        Me.cmbInteresse2.Name = "cmbInteresse2"
+        Me.cmbInteresse2.Size = New System.Drawing.Size(147, 21)
+        Me.cmbInteresse2.TabIndex = 31
+        '
+        'cmbInteresse1
+        '
+        Me.cmbInteresse1.DropDownHeight = 250
+        Me.cmbInteresse1.DropDownWidth = 250
+        Me.cmbInteresse1.FormattingEnabled = True
+        Me.cmbInteresse1.IntegralHeight = False
+        Me.cmbInteresse1.Location = New System.Drawing.Point(83, 23)
+        Me.cmbInteresse1.Name = "cmbInteresse1"
+        Me.cmbInteresse1.Size = New System.Drawing.Size(147, 21)
+        Me.cmbInteresse1.TabIndex = 30
+        '
+        'chkGlobal
+        '
+        Me.chkGlobal.Location = New System.Drawing.Point(410, 16)
+        Me.chkGlobal.Name = "chkGlobal"
+        Me.chkGlobal.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.chkGlobal.Size = New System.Drawing.Size(69, 24)
+        Me.chkGlobal.TabIndex = 46
+        Me.chkGlobal.Text = "Global"
+        Me.chkGlobal.UseVisualStyleBackColor = True
+        '
+        'btnFunktion
+        '
+        Me.btnFunktion.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnFunktion.BackColor = System.Drawing.Color.White
+        Me.btnFunktion.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.btnFunktion.FlatAppearance.BorderSize = 0
+        Me.btnFunktion.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(190, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.btnFunktion.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnFunktion.Location = New System.Drawing.Point(375, 355)
+        Me.btnFunktion.Name = "btnFunktion"
+        Me.btnFunktion.Size = New System.Drawing.Size(108, 22)
+        Me.btnFunktion.TabIndex = 15
+        Me.btnFunktion.Text = "Funktiontext"
+        Me.btnFunktion.UseVisualStyleBackColor = False
+        '
+        'btnAbbrechen
+        '
+        Me.btnAbbrechen.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnAbbrechen.BackColor = System.Drawing.Color.White
+        Me.btnAbbrechen.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.btnAbbrechen.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(190, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.btnAbbrechen.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnAbbrechen.Location = New System.Drawing.Point(489, 355)
+        Me.btnAbbrechen.Name = "btnAbbrechen"
+        Me.btnAbbrechen.Size = New System.Drawing.Size(108, 22)
+        Me.btnAbbrechen.TabIndex = 16
+        Me.btnAbbrechen.Text = "&Abbrechen"
+        Me.btnAbbrechen.UseVisualStyleBackColor = False
+        '
+        'btnZurücksetzen
+        '
+        Me.btnZurücksetzen.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.btnZurücksetzen.BackColor = System.Drawing.Color.White
+        Me.btnZurücksetzen.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.btnZurücksetzen.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(190, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.btnZurücksetzen.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnZurücksetzen.Location = New System.Drawing.Point(12, 355)
+        Me.btnZurücksetzen.Name = "btnZurücksetzen"
+        Me.btnZurücksetzen.Size = New System.Drawing.Size(108, 22)
+        Me.btnZurücksetzen.TabIndex = 17
+        Me.btnZurücksetzen.Text = "&Zurücksetzen"
+        Me.btnZurücksetzen.UseVisualStyleBackColor = False
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.chkGlobal)
+        Me.GroupBox1.Controls.Add(Me.btnSpeichern)
+        Me.GroupBox1.Controls.Add(Me.btnLoeschen)
+        Me.GroupBox1.Controls.Add(Me.btnNeu)
+        Me.GroupBox1.Controls.Add(Me.cmbAuswahl)
+        Me.GroupBox1.Location = New System.Drawing.Point(12, 4)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(585, 51)
+        Me.GroupBox1.TabIndex = 67
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "Eingrenzung laden/speichern"
+        '
+        'btnSpeichern
+        '
+        Me.btnSpeichern.BackColor = System.Drawing.Color.White
+        Me.btnSpeichern.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.btnSpeichern.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(190, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.btnSpeichern.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnSpeichern.ForeColor = System.Drawing.Color.Black
+        Me.btnSpeichern.Image = CType(resources.GetObject("btnSpeichern.Image"), System.Drawing.Image)
+        Me.btnSpeichern.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnSpeichern.Location = New System.Drawing.Point(263, 19)
+        Me.btnSpeichern.Name = "btnSpeichern"
+        Me.btnSpeichern.Size = New System.Drawing.Size(109, 23)
+        Me.btnSpeichern.TabIndex = 71
+        Me.btnSpeichern.Text = "Speichern"
+        Me.btnSpeichern.TextColor = System.Drawing.Color.Black
+        Me.btnSpeichern.UseVisualStyleBackColor = False
+        Me.btnSpeichern.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnSpeichern.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnSpeichern.Belletra_BorderRadius = 0
+        Me.btnSpeichern.Belletra_BorderSize = 1
+        Me.btnSpeichern.Belletra_UseCustomFlatDesign = False
+        Me.btnSpeichern.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Small
+        Me.btnSpeichern.BelletraClickOnEnter = False
+        Me.btnSpeichern.BelletraImageKey = "Speichern"
+        '
+        'btnLoeschen
+        '
+        Me.btnLoeschen.BackColor = System.Drawing.Color.White
+        Me.btnLoeschen.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.btnLoeschen.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(190, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.btnLoeschen.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnLoeschen.ForeColor = System.Drawing.Color.Black
+        Me.btnLoeschen.Image = CType(resources.GetObject("btnLoeschen.Image"), System.Drawing.Image)
+        Me.btnLoeschen.Location = New System.Drawing.Point(234, 19)
+        Me.btnLoeschen.Name = "btnLoeschen"
+        Me.btnLoeschen.Padding = New System.Windows.Forms.Padding(0, 0, 2, 2)
+        Me.btnLoeschen.Size = New System.Drawing.Size(23, 21)
+        Me.btnLoeschen.TabIndex = 70
+        Me.btnLoeschen.TextColor = System.Drawing.Color.Black
+        Me.btnLoeschen.UseVisualStyleBackColor = False
+        Me.btnLoeschen.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnLoeschen.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnLoeschen.Belletra_BorderRadius = 0
+        Me.btnLoeschen.Belletra_BorderSize = 1
+        Me.btnLoeschen.Belletra_UseCustomFlatDesign = False
+        Me.btnLoeschen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Small
+        Me.btnLoeschen.BelletraClickOnEnter = False
+        Me.btnLoeschen.BelletraImageKey = "Minus"
+        '
+        'btnNeu
+        '
+        Me.btnNeu.BackColor = System.Drawing.Color.White
+        Me.btnNeu.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.btnNeu.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(190, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.btnNeu.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnNeu.ForeColor = System.Drawing.Color.Black
+        Me.btnNeu.Image = CType(resources.GetObject("btnNeu.Image"), System.Drawing.Image)
+        Me.btnNeu.Location = New System.Drawing.Point(201, 19)
+        Me.btnNeu.Name = "btnNeu"
+        Me.btnNeu.Padding = New System.Windows.Forms.Padding(0, 0, 2, 2)
+        Me.btnNeu.Size = New System.Drawing.Size(23, 21)
+        Me.btnNeu.TabIndex = 69
+        Me.btnNeu.TextColor = System.Drawing.Color.Black
+        Me.btnNeu.UseVisualStyleBackColor = False
+        Me.btnNeu.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnNeu.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnNeu.Belletra_BorderRadius = 0
+        Me.btnNeu.Belletra_BorderSize = 1
+        Me.btnNeu.Belletra_UseCustomFlatDesign = False
+        Me.btnNeu.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Small
+        Me.btnNeu.BelletraClickOnEnter = False
+        Me.btnNeu.BelletraImageKey = "Plus"
+        '
+        'cmbAuswahl
+        '
+        Me.cmbAuswahl.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbAuswahl.FormattingEnabled = True
+        Me.cmbAuswahl.Location = New System.Drawing.Point(18, 19)
+        Me.cmbAuswahl.Name = "cmbAuswahl"
+        Me.cmbAuswahl.Size = New System.Drawing.Size(177, 21)
+        Me.cmbAuswahl.TabIndex = 67
+        Me.cmbAuswahl.TabStop = False
+        '
+        'AdrErweitertEingrenzung
+        '
+        Me.AcceptButton = Me.btnFunktion
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.ClientSize = New System.Drawing.Size(609, 388)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.btnZurücksetzen)
+        Me.Controls.Add(Me.btnFunktion)
+        Me.Controls.Add(Me.btnAbbrechen)
+        Me.Controls.Add(Me.TabControl1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Margin = New System.Windows.Forms.Padding(6, 8, 6, 8)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "AdrErweitertEingrenzung"
+        Me.Text = "Adresse eingrenzen"
+        Me.TopMost = True
+        Me.BelletraFormBackupLeft = 15
+        Me.BelletraFormBackupTop = 15
+        Me.TabControl1.ResumeLayout(False)
+        Me.TabFiltern.ResumeLayout(False)
+        Me.TabFiltern.PerformLayout()
+        Me.TabSortieren.ResumeLayout(False)
+        Me.grpSortierenDannNach.ResumeLayout(False)
+        Me.grpSortierenDannNach.PerformLayout()
+        Me.grpSortierenNach.ResumeLayout(False)
+        Me.grpSortierenNach.PerformLayout()
+        Me.TabUmsatz.ResumeLayout(False)
+        Me.TabUmsatz.PerformLayout()
+        Me.BelletraGroupBox2.ResumeLayout(False)
+        Me.BelletraGroupBox2.PerformLayout()
+        Me.BelletraGroupBox1.ResumeLayout(False)
+        Me.BelletraGroupBox1.PerformLayout()
+        Me.TabInteressen.ResumeLayout(False)
+        Me.grpInteressen.ResumeLayout(False)
+        Me.GroupBox1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

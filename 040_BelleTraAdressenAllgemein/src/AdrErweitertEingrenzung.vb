@@ -1,0 +1,77 @@
+Imports VB = Microsoft.VisualBasic
+Imports BelleTra.Adressen.Basis
+Imports BelleTra.Basis.Collection
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class AdrErweitertEingrenzung
+    Inherits BelleTra.Basis.Forms.BelletraForm
+
+    ''' <summary>
+    ''' The DesignerGenerated attribute marks this class as maintained by the Windows Forms
+    ''' designer, which rewrites these declarations. Hand edits here can be lost on the next
+    ''' designer save.
+    ''' </summary>
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents BelletraGroupBox2 As Belletra.Basis.Controls.BelletraGroupBox
+    Friend WithEvents BelletraGroupBox1 As Belletra.Basis.Controls.BelletraGroupBox
+    Friend WithEvents grpInteressen As Belletra.Basis.Controls.BelletraGroupBox
+    ''' <summary>
+    ''' There are four interest slots, each paired with a cmbInteresseVerknpf of the same number.
+    ''' The prefix is spelled differently from cmbVerknüpf, so a search for one misses the other.
+    ''' </summary>
+    Friend WithEvents cmbInteresseVerknpf4 As Belletra.Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbInteresse4 As Belletra.Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbInteresseVerknpf3 As Belletra.Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbInteresseVerknpf2 As Belletra.Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbInteresse3 As Belletra.Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbInteresse2 As Belletra.Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbInteresse1 As Belletra.Basis.Controls.BelletraComboBox
+    Friend WithEvents lblVergleichStrich1 As System.Windows.Forms.Label
+    Friend WithEvents txtVergleichBis1 As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtVergleichVon1 As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents lblVergleichStrich6 As System.Windows.Forms.Label
+    Friend WithEvents txtVergleichBis6 As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtVergleichVon6 As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents lblVergleichStrich5 As System.Windows.Forms.Label
+    Friend WithEvents txtVergleichBis5 As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtVergleichVon5 As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents lblVergleichStrich4 As System.Windows.Forms.Label
+    Friend WithEvents txtVergleichBis4 As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtVergleichVon4 As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents lblVergleichStrich3 As System.Windows.Forms.Label
+    Friend WithEvents txtVergleichBis3 As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtVergleichVon3 As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents lblVergleichStrich2 As System.Windows.Forms.Label
+    Friend WithEvents txtVergleichBis2 As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtVergleichVon2 As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents btnZurücksetzen As System.Windows.Forms.Button
+    Friend WithEvents cmbVerknüpf1 As Belletra.Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbInteresseVerknpf1 As Belletra.Basis.Controls.BelletraComboBox
+    Friend WithEvents chkGlobal As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnSpeichern As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnLoeschen As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnNeu As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents cmbAuswahl As System.Windows.Forms.ComboBox
+    Friend WithEvents chkMarkiert2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMarkiert1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMarkiert6 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMarkiert5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMarkiert4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMarkiert3 As System.Windows.Forms.CheckBox
+    ''' <summary>
+    ''' The three sales sources are separate checkboxes. Nothing in these declarations requires at
+    ''' least one of them to be checked.
+    ''' </summary>
+    Friend WithEvents check_LSUmsatz As System.Windows.Forms.CheckBox
+    Friend WithEvents check_RGUmsatz As System.Windows.Forms.CheckBox
+    Friend WithEvents check_KasseUmsatz As System.Windows.Forms.CheckBox
+
+    ''' <summary>
+    ''' A class-level Dim is Private in Visual Basic, so this field has the same access as m_AdrGrp.
+    ''' Changing it to Friend or Public would widen access to the filter object.
+    ''' </summary>
+    Dim m_ErweitertFilter As AdrEingrenzFilterErweitert
+    Private m_AdrGrp As AdrGruppe
+
+End Class

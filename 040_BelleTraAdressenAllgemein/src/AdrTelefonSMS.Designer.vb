@@ -1,0 +1,195 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class AdrTelefonSMS
+    Inherits Belletra.Basis.Forms.BelletraForm
+
+    'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Wird vom Windows Form-Designer benötigt.
+    Private components As System.ComponentModel.IContainer
+
+    'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
+    'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
+    'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrTelefonSMS))
+        Me.txtSMSText = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.BelletraLabel1 = New Belletra.Basis.Controls.BelletraLabel()
+        Me.txtNummer = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtZeichen = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.BelletraLabel2 = New Belletra.Basis.Controls.BelletraLabel()
+        Me.btnSenden = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnAbbrechen = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnSchließen = New Belletra.Basis.Controls.BelletraButton()
+        Me.SuspendLayout()
+        '
+        'txtSMSText
+        '
+        Me.txtSMSText.BackColor = System.Drawing.Color.Black
+        Me.txtSMSText.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.txtSMSText.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtSMSText.ForeColor = System.Drawing.Color.White
+        Me.txtSMSText.Location = New System.Drawing.Point(13, 75)
+        Me.txtSMSText.MaxLength = 4000
+        Me.txtSMSText.Multiline = True
+        Me.txtSMSText.Name = "txtSMSText"
+        Me.txtSMSText.Size = New System.Drawing.Size(249, 207)
+        Me.txtSMSText.BelletraDataBoundProzentBox = False
+        Me.txtSMSText.BelletraFormatEnabled = False
+        Me.txtSMSText.BelletraFormatString = "#,##0.00"
+        Me.txtSMSText.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Kein
+        Me.txtSMSText.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtSMSText.BelletraProzentAusgabeAktivieren = False
+        Me.txtSMSText.BelletraProzentText = "0,00000"
+        Me.txtSMSText.TabIndex = 0
+        '
+        'BelletraLabel1
+        '
+        Me.BelletraLabel1.AutoSize = True
+        Me.BelletraLabel1.BackColor = System.Drawing.Color.Transparent
+        Me.BelletraLabel1.ForeColor = System.Drawing.Color.White
+        Me.BelletraLabel1.Location = New System.Drawing.Point(12, 296)
+        Me.BelletraLabel1.Name = "BelletraLabel1"
+        Me.BelletraLabel1.Size = New System.Drawing.Size(46, 13)
+        Me.BelletraLabel1.BelletraWährungAnzeigen = False
+        Me.BelletraLabel1.TabIndex = 1
+        Me.BelletraLabel1.Text = "Nummer"
+        '
+        'txtNummer
+        '
+        Me.txtNummer.BackColor = System.Drawing.Color.Black
+        Me.txtNummer.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.txtNummer.ForeColor = System.Drawing.Color.White
+        Me.txtNummer.Location = New System.Drawing.Point(64, 294)
+        Me.txtNummer.Name = "txtNummer"
+        Me.txtNummer.ReadOnly = True
+        Me.txtNummer.Size = New System.Drawing.Size(198, 20)
+        Me.txtNummer.BelletraDataBoundProzentBox = False
+        Me.txtNummer.BelletraFormatEnabled = False
+        Me.txtNummer.BelletraFormatString = "#,##0.00"
+        Me.txtNummer.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Kein
+        Me.txtNummer.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtNummer.BelletraProzentAusgabeAktivieren = False
+        Me.txtNummer.BelletraProzentText = "0,00000"
+        Me.txtNummer.TabIndex = 2
+        Me.txtNummer.TabStop = False
+        '
+        'txtZeichen
+        '
+        Me.txtZeichen.BackColor = System.Drawing.Color.Black
+        Me.txtZeichen.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.txtZeichen.ForeColor = System.Drawing.Color.White
+        Me.txtZeichen.Location = New System.Drawing.Point(64, 316)
+        Me.txtZeichen.Name = "txtZeichen"
+        Me.txtZeichen.ReadOnly = True
+        Me.txtZeichen.Size = New System.Drawing.Size(198, 20)
+        Me.txtZeichen.BelletraDataBoundProzentBox = False
+        Me.txtZeichen.BelletraFormatEnabled = False
+        Me.txtZeichen.BelletraFormatString = "#,##0.00"
+        Me.txtZeichen.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Kein
+        Me.txtZeichen.BelletraOnFocusCursorOnTextEnd = False
+        Me.txtZeichen.BelletraProzentAusgabeAktivieren = False
+        Me.txtZeichen.BelletraProzentText = "0,00000"
+        Me.txtZeichen.TabIndex = 4
+        Me.txtZeichen.TabStop = False
+        '
+        'BelletraLabel2
+        '
+        Me.BelletraLabel2.AutoSize = True
+        Me.BelletraLabel2.BackColor = System.Drawing.Color.Transparent
+        Me.BelletraLabel2.ForeColor = System.Drawing.Color.White
+        Me.BelletraLabel2.Location = New System.Drawing.Point(12, 318)
+        Me.BelletraLabel2.Name = "BelletraLabel2"
+        Me.BelletraLabel2.Size = New System.Drawing.Size(46, 13)
+        Me.BelletraLabel2.BelletraWährungAnzeigen = False
+        Me.BelletraLabel2.TabIndex = 3
+        Me.BelletraLabel2.Text = "Zeichen"
+        '
+        'btnSenden
+        '
+        Me.btnSenden.BackgroundImage = CType(resources.GetObject("btnSenden.BackgroundImage"), System.Drawing.Image)
+        Me.btnSenden.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnSenden.Location = New System.Drawing.Point(181, 342)
+        Me.btnSenden.Name = "btnSenden"
+        Me.btnSenden.Size = New System.Drawing.Size(81, 23)
+        Me.btnSenden.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
+        Me.btnSenden.BelletraClickOnEnter = False
+        Me.btnSenden.BelletraImageKey = Nothing
+        Me.btnSenden.TabIndex = 5
+        Me.btnSenden.TabStop = False
+        Me.btnSenden.Text = "Senden"
+        Me.btnSenden.UseVisualStyleBackColor = True
+        '
+        'btnAbbrechen
+        '
+        Me.btnAbbrechen.BackgroundImage = CType(resources.GetObject("btnAbbrechen.BackgroundImage"), System.Drawing.Image)
+        Me.btnAbbrechen.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnAbbrechen.Location = New System.Drawing.Point(12, 342)
+        Me.btnAbbrechen.Name = "btnAbbrechen"
+        Me.btnAbbrechen.Size = New System.Drawing.Size(81, 23)
+        Me.btnAbbrechen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
+        Me.btnAbbrechen.BelletraClickOnEnter = False
+        Me.btnAbbrechen.BelletraImageKey = Nothing
+        Me.btnAbbrechen.TabIndex = 6
+        Me.btnAbbrechen.TabStop = False
+        Me.btnAbbrechen.Text = "Abbrechen"
+        Me.btnAbbrechen.UseVisualStyleBackColor = True
+        '
+        'btnSchließen
+        '
+        Me.btnSchließen.BackColor = System.Drawing.Color.Transparent
+        Me.btnSchließen.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnSchließen.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnSchließen.ForeColor = System.Drawing.Color.White
+        Me.btnSchließen.Location = New System.Drawing.Point(236, 12)
+        Me.btnSchließen.Name = "btnSchließen"
+        Me.btnSchließen.Size = New System.Drawing.Size(26, 24)
+        Me.btnSchließen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
+        Me.btnSchließen.BelletraClickOnEnter = False
+        Me.btnSchließen.BelletraImageKey = Nothing
+        Me.btnSchließen.TabIndex = 7
+        Me.btnSchließen.Text = "X"
+        Me.btnSchließen.UseVisualStyleBackColor = False
+        Me.btnSchließen.Visible = False
+        '
+        'AdrTelefonSMS
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.BackgroundImage = CType(resources.GetObject("$this.BackgroundImage"), System.Drawing.Image)
+        Me.ClientSize = New System.Drawing.Size(280, 429)
+        Me.Controls.Add(Me.btnSchließen)
+        Me.Controls.Add(Me.btnAbbrechen)
+        Me.Controls.Add(Me.btnSenden)
+        Me.Controls.Add(Me.txtZeichen)
+        Me.Controls.Add(Me.BelletraLabel2)
+        Me.Controls.Add(Me.txtNummer)
+        Me.Controls.Add(Me.BelletraLabel1)
+        Me.Controls.Add(Me.txtSMSText)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "AdrTelefonSMS"
+        Me.ShowInTaskbar = False
+        Me.BelletraFormBackupLeft = 15
+        Me.BelletraFormBackupTop = 15
+        Me.Text = "SMS Senden"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents txtSMSText As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents BelletraLabel1 As Belletra.Basis.Controls.BelletraLabel
+    Friend WithEvents txtNummer As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtZeichen As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents BelletraLabel2 As Belletra.Basis.Controls.BelletraLabel
+    Friend WithEvents btnSenden As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnAbbrechen As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnSchließen As Belletra.Basis.Controls.BelletraButton
+End Class

@@ -1,0 +1,34 @@
+Imports Quatero.ProjektRegieauftrag.Entitys
+Imports Quatero.Basis.EvrovanProjektauftrag
+Public Enum AuftragPositionsarten
+    Z_HStufe1 = 1
+    Z_HStufe2 = 2
+    Z_HStufe3 = 3
+    Z_HStufe4 = 4
+    Z_HStufe5 = 5
+    ''' <summary>
+    ''' Z_Pos is 0, so an unassigned value of this enum reads as Z_Pos.
+    ''' </summary>
+    Z_Pos = 0
+    Z_Titel = 10
+    Z_Los = 20
+    Z_Abschnitt = 30
+    Z_Hauptabschnitt = 40
+    Z_Fremdleistung = 50
+    Z_StundenLohn = 60
+    Z_Zuschlag = 70
+    Z_ZwischenSumme = 80 'nicht in db merken
+    Z_Seitenvorschub = 90
+    Z_Leerzeilen = 100
+    Z_GesamtSumme = 110
+    Z_Textbaustein = 120
+    Z_EUR_Zuschlag = 130 'Eur.posten , nur für Aufteilung auf angehakte Positionen
+
+    ''' <summary>
+    ''' The hierarchy bounds reuse existing values: Z_MinHierarchiestufe is 10 (Z_Titel) and
+    ''' Z_MaxHierarchiestufe is 40 (Z_Hauptabschnitt), so the range 10 to 40 excludes Z_HStufe1 to
+    ''' 5.
+    ''' </summary>
+    Z_MinHierarchiestufe = AuftragPositionsArten.Z_Titel
+    Z_MaxHierarchiestufe = AuftragPositionsArten.Z_Hauptabschnitt
+End Enum

@@ -1,0 +1,64 @@
+Partial Class frmProjektauftragSuchen
+    Inherits Quatero.Basis.Forms.EvrovanForm
+
+    Friend WithEvents SplitContainer2 As Quatero.Controls.EvrovanSplitContainer
+    Friend WithEvents cmdConfigTree As System.Windows.Forms.Button
+    Friend WithEvents cmdSuchen As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Suchbegriff As System.Windows.Forms.TextBox
+    Friend WithEvents SplitContainer1 As Quatero.Controls.EvrovanSplitContainer
+    Friend WithEvents ConfigTree As System.Windows.Forms.TreeView
+    Friend WithEvents AuswahlBearbeitungsStatus As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents AuswahlAuftragStatus As System.Windows.Forms.ComboBox
+    Friend WithEvents AuswahlProgrammteil As System.Windows.Forms.CheckedListBox
+    Friend WithEvents blnBearbeitungsstatusAktiv As System.Windows.Forms.CheckBox
+    Friend WithEvents SplitContainer3 As System.Windows.Forms.SplitContainer
+    Friend WithEvents ResultList As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents SplitContainer4 As System.Windows.Forms.SplitContainer
+    Friend WithEvents cmdOK As Quatero.Controls.EvrovanButton
+    Friend WithEvents cmdZurück As Quatero.Controls.EvrovanButton
+    Friend WithEvents AnzeigeAnzahlDatensätze As System.Windows.Forms.Label
+    Friend WithEvents LabelAnschriftKunde As System.Windows.Forms.Label
+    Friend WithEvents AnschriftProjekt As System.Windows.Forms.TextBox
+    Friend WithEvents AnschriftKunde As System.Windows.Forms.TextBox
+    Friend WithEvents LabelAnschriftProjekt As System.Windows.Forms.Label
+    Friend WithEvents LabelDatumeingrenzung As System.Windows.Forms.Label
+    Friend WithEvents VonDatumeingrenzung As Quatero.Controls.ctlDatumEingabe
+    Friend WithEvents BisDatumeingrenzung As Quatero.Controls.ctlDatumEingabe
+    Friend WithEvents DatumBereichauswahl As Quatero.Controls.ctlEingrenzDatum
+    Friend WithEvents FilterVorgangNr As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents AnzVorgangDetails As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AnzArt As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AnzNr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AnzDruckdatum As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cmdExcelExport As Quatero.Controls.EvrovanButton
+    Friend WithEvents blnDetailSuche As System.Windows.Forms.CheckBox
+    Friend WithEvents cmdWeiterSuchen As Quatero.Controls.EvrovanButton
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents Herkunft As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ProjektNr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents BearbeitungsStatus As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents Datum As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AuftragStatus As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents StatusText As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Bezeichnung As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Gewerk As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SuchnameAdr1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SuchnameAdr2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SuchnameAdr3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SuchnameAdr4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AngebotNr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents RechnungNr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ABRechnungNr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Sachbearbeiter As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Bauleiter As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Verkäufer As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DruckDatumAngebot As System.Windows.Forms.DataGridViewTextBoxColumn
+
+End Class

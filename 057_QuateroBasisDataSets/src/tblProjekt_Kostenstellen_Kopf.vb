@@ -1,0 +1,2 @@
+Partial Class tblProjekt_Kostenstellen_Kopf
+End Class

@@ -1,0 +1,3 @@
+Public Class ZeitenImportieren
+
+End Class

@@ -1,0 +1,89 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class ArtikelStapelLoeschen
+    Inherits Belletra.Basis.Forms.BelletraForm
+
+    'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Wird vom Windows Form-Designer benötigt.
+    Private components As System.ComponentModel.IContainer
+
+    'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
+    'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
+    'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ArtikelStapelLoeschen))
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.btnLöschen = New Belletra.Basis.Controls.BelletraButton()
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.GroupBox1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox1.Controls.Add(Me.btnLöschen)
+        Me.GroupBox1.Location = New System.Drawing.Point(12, 2)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(532, 100)
+        Me.GroupBox1.TabIndex = 0
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "Löschen"
+        '
+        'btnLöschen
+        '
+        Me.btnLöschen.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnLöschen.BackColor = System.Drawing.Color.White
+        Me.btnLöschen.FlatAppearance.BorderColor = System.Drawing.Color.Gray
+        Me.btnLöschen.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(190, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(253, Byte), Integer))
+        Me.btnLöschen.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnLöschen.ForeColor = System.Drawing.Color.Black
+        Me.btnLöschen.Image = CType(resources.GetObject("btnLöschen.Image"), System.Drawing.Image)
+        Me.btnLöschen.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnLöschen.Location = New System.Drawing.Point(417, 19)
+        Me.btnLöschen.Name = "btnLöschen"
+        Me.btnLöschen.Size = New System.Drawing.Size(111, 32)
+        Me.btnLöschen.TabIndex = 13
+        Me.btnLöschen.Text = "Stapel löschen"
+        Me.btnLöschen.TextColor = System.Drawing.Color.Black
+        Me.btnLöschen.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.ToolTip1.SetToolTip(Me.btnLöschen, "Löscht alle selektierten Artikel")
+        Me.btnLöschen.UseVisualStyleBackColor = False
+        Me.btnLöschen.Belletra_BackgroundColor = System.Drawing.Color.White
+        Me.btnLöschen.Belletra_BorderColor = System.Drawing.Color.Black
+        Me.btnLöschen.Belletra_BorderRadius = 0
+        Me.btnLöschen.Belletra_BorderSize = 1
+        Me.btnLöschen.Belletra_UseCustomFlatDesign = False
+        Me.btnLöschen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
+        Me.btnLöschen.BelletraClickOnEnter = False
+        Me.btnLöschen.BelletraImageKey = "Minus"
+        '
+        'ArtikelStapelLoeschen
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.BackColor = System.Drawing.Color.Transparent
+        Me.ClientSize = New System.Drawing.Size(556, 111)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Name = "ArtikelStapelLoeschen"
+        Me.BelletraFormAutoBackColorEnabled = False
+        Me.BelletraFormBackupLeft = 15
+        Me.BelletraFormBackupTop = 15
+        Me.GroupBox1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents btnLöschen As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents ToolTip1 As ToolTip
+End Class

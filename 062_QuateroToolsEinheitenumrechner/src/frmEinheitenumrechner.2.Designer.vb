@@ -1,0 +1,4 @@
+Partial Class frmEinheitenumrechner
+    Inherits Quatero.Basis.Forms.EvrovanForm
+
+End Class

@@ -1,0 +1,14 @@
+''' <summary>
+''' Adds nothing. All behaviour comes from VorgabenVerwalten.
+''' </summary>
+Public Class Vorgaben
+  Inherits Quatero.Artikel.Daten.VorgabenVerwalten
+
+  Public Sub New(
+  )
+
+    MyBase.New()
+
+  End Sub
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class AdrImport
+    Inherits Quatero.Basis.Vorgaben.VorgabeForm
+
+    Friend WithEvents TabControl As System.Windows.Forms.TabControl
+    Friend WithEvents TabImport As System.Windows.Forms.TabPage
+    Friend WithEvents TabEinstellungen As System.Windows.Forms.TabPage
+    Friend WithEvents grdImport As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents btnNeueDatei As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnAdressenImportieren As Quatero.Controls.EvrovanButton
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents grpProfildetails As System.Windows.Forms.GroupBox
+    Friend WithEvents btnSpeichern As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnLöschen As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnNeu As Quatero.Controls.EvrovanButton
+    Friend WithEvents cmbProfile As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents cmbTrennzeichen As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents txtProfilname As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents chkErsteZeileAnders As System.Windows.Forms.CheckBox
+    Friend WithEvents cmbUmschlusszeichen As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents grdVorschau As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents bs As BindingSource
+    Friend WithEvents lblDatei As Label
+    Friend WithEvents lblGrdVorschauLeer As Label
+    Friend WithEvents lblDateiPfadVorschau As Label
+    Friend WithEvents btnDateiVorschau As Controls.EvrovanButton
+    Friend WithEvents chkSpaltenstellenFest As CheckBox
+    Friend WithEvents Label24 As Label
+    Friend WithEvents bsProfilStellen As BindingSource
+    Friend WithEvents bNavProfilStellen As Controls.EvrovanBindingNavigator
+    Friend WithEvents BindingNavigatorAddItem As Controls.EvrovanSmallToolStripButton
+    Friend WithEvents BindingNavigatorDeleteItem As Controls.EvrovanSmallToolStripButton
+    Friend WithEvents txtFeldLand As Controls.EvrovanTextBox
+    Friend WithEvents Label17 As Label
+    Friend WithEvents txtFeldStraße As Controls.EvrovanTextBox
+    Friend WithEvents Label16 As Label
+    Friend WithEvents txtFeldName3 As Controls.EvrovanTextBox
+    Friend WithEvents Label15 As Label
+    Friend WithEvents txtFeldName2 As Controls.EvrovanTextBox
+    Friend WithEvents Label14 As Label
+    Friend WithEvents txtFeldName1 As Controls.EvrovanTextBox
+    Friend WithEvents Label13 As Label
+    Friend WithEvents txtFeldAnrede As Controls.EvrovanTextBox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents txtFeldSuchname As Controls.EvrovanTextBox
+    Friend WithEvents Label11 As Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class AdrImport
+    Inherits Quatero.Basis.Vorgaben.VorgabeForm
+
+    Friend WithEvents txtFeldNummer As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtFeldExterneBemerkung As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents txtFeldInterneBemerkung As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents txtFeldWebsite As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents txtFeldEMail As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents txtFeldMobil As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents txtFeldFax As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents txtFeldTelefon As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents txtFeldOrt As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents txtFeldPLZ As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents grdProfilStellen As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents btnPlatzhalterNummer As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterPLZ As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterLand As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterStraße As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterName3 As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterName2 As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterName1 As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterAnrede As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterSuchname As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterExterneBemerkung As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterInterneBemerkung As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterWebsite As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterEMail As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterMobil As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterFax As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterTelefon As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterOrt As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnSpalteneinstellAnzeigen As Quatero.Controls.EvrovanButton
+    Friend WithEvents bNavImport As Quatero.Controls.EvrovanBindingNavigator
+    Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnAktualisieren As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bsImport As System.Windows.Forms.BindingSource
+    Friend WithEvents cmbUntergruppe As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,12 @@
+''' <summary>
+''' The values are implicit: Evrovan is 0 and QuaveTix is 1. Add new options only at the end.
+''' </summary>
+Public Enum BaseSoftwarehausOption
+    Evrovan
+    QuaveTix
+End Enum
+
+Public Interface IProgrammModus
+    Property ProgrammNetModus() As Byte
+    Property ProgrammModulModus As Byte
+End Interface

@@ -1,0 +1,37 @@
+Option Compare Text
+
+Imports System.Globalization
+Imports System.Windows.Data
+
+Public Class VergleichToBooleanConverter
+	Implements IMultiValueConverter 'Equals-Vergleich von zwei oder mehreren Parametern
+
+	Public Function Convert(values() As Object,
+							targetType As Type,
+							parameter As Object,
+							culture As CultureInfo) As Object Implements IMultiValueConverter.Convert
+		Try
+			' True unless two values of the same runtime type differ. Differently typed values
+			' never count, so (1, "2") is True. An exception before a mismatch also yields
+			' True.
+			For index0 As Int16 = 0 To UBound(values)
+				For Index As Int16 = index0 + 1 To UBound(values)
+					If values(index0).[GetType]() = values(Index).[GetType]() Then
+						If values(index0) <> values(Index) Then
+							Return False
+						End If
+					End If
+				Next
+			Next
+		Catch ex As Exception
+		End Try
+		Return True
+	End Function
+
+	Public Function ConvertBack(value As Object,
+								targetTypes() As Type,
+								parameter As Object,
+								culture As CultureInfo) As Object() Implements IMultiValueConverter.ConvertBack
+		Return Nothing
+	End Function
+End Class

@@ -1,0 +1,52 @@
+Partial Class Artikel_Suchen
+    Inherits Quatero.Basis.Forms.EvrovanForm
+
+    Friend WithEvents Suchbegriff As Quatero.Controls.EvrovanTextBoxMitBeschreibung
+    Friend WithEvents btnAnsicht_Spalten As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnAnsicht_Einzel As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnAnsicht_Liste As Quatero.Controls.EvrovanButton
+    Friend WithEvents grpAnsicht As Quatero.Controls.EvrovanGroupBox
+    Friend WithEvents grpWeiterFilter As Quatero.Controls.EvrovanGroupBox
+    Friend WithEvents btnSuchenZurück As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnSuchen As Quatero.Controls.EvrovanButton
+    Friend WithEvents lblRabattgruppe As System.Windows.Forms.Label
+    Friend WithEvents WarenGruppe_Filter As Quatero.Controls.EvrovanMCComboBox
+    Friend WithEvents lblWarengruppe As System.Windows.Forms.Label
+    Friend WithEvents RabattGr_Filter As Quatero.Controls.EvrovanMCComboBox
+    Friend WithEvents lblPreis As System.Windows.Forms.Label
+    Friend WithEvents PreisBis_Filter As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents PreisVon_Filter As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents grpSuchen As System.Windows.Forms.GroupBox
+    Friend WithEvents lblBestellnr As System.Windows.Forms.Label
+    Friend WithEvents Bestellnummer_Filter As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents lblKurztext As System.Windows.Forms.Label
+    Friend WithEvents Kurztext_Filter As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents lblMatchcode As System.Windows.Forms.Label
+    Friend WithEvents Matchcode_Filter As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents lblHändler As System.Windows.Forms.Label
+    Friend WithEvents HKZ_Filter As Quatero.Controls.EvrovanMCComboBox
+    Friend WithEvents lblArtikelnummer As System.Windows.Forms.Label
+    Friend WithEvents ArtikelNummer_Filter As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents btnFilter_Aus As System.Windows.Forms.Button
+    Friend WithEvents btnFilterEin As System.Windows.Forms.Button
+    Friend WithEvents BS_ArtikelÜbernahme As System.Windows.Forms.BindingSource
+    Friend WithEvents Einstellungen As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents nudMakroMulti As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents lblLager As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents sfhSuchErgebnis As Quatero.Controls.SubFormHolder
+    Friend WithEvents ContainerHorizontal As Quatero.Controls.EvrovanSplitContainer
+    Friend WithEvents ContainerVertikal As Quatero.Controls.EvrovanSplitContainer
+    Friend WithEvents Label7 As Label
+    Friend WithEvents grdNotizZettel As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents grdArtikelÜbernehmen As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bNavNotizzettel As Quatero.Controls.EvrovanBindingNavigator
+    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents bNavArtikelÜbernahme As Quatero.Controls.EvrovanBindingNavigator
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+End Class

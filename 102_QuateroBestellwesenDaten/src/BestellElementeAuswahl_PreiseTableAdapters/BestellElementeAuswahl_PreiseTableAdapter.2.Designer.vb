@@ -1,0 +1,851 @@
+Option Strict Off
+Option Explicit On
+
+Namespace BestellElementeAuswahl_PreiseTableAdapters
+    
+    Partial Public Class BestellElementeAuswahl_PreiseTableAdapter
+        Inherits Global.System.ComponentModel.Component
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
+        Public Overloads Overridable Function Update(ByVal ProgID As String, ByVal Sort As String, ByVal HKZ_1 As String, ByVal BestellNr_1 As String, ByVal Ek_1 As Global.System.Nullable(Of Double), ByVal OK_1 As Boolean, ByVal HauptArtikel_1 As Boolean, ByVal HKZ_2 As String, ByVal BestellNr_2 As String, ByVal Ek_2 As Global.System.Nullable(Of Double), ByVal OK_2 As Boolean, ByVal HauptArtikel_2 As Boolean, ByVal HKZ_3 As String, ByVal BestellNr_3 As String, ByVal Ek_3 As Global.System.Nullable(Of Double), ByVal OK_3 As Boolean, ByVal HauptArtikel_3 As Boolean, ByVal HKZ_4 As String, ByVal BestellNr_4 As String, ByVal Ek_4 As Global.System.Nullable(Of Double), ByVal OK_4 As Boolean, ByVal HauptArtikel_4 As Boolean, ByVal HKZ_5 As String, ByVal BestellNr_5 As String, ByVal Ek_5 As Global.System.Nullable(Of Double), ByVal OK_5 As Boolean, ByVal HauptArtikel_5 As Boolean, ByVal HKZ_6 As String, ByVal BestellNr_6 As String, ByVal Ek_6 As Global.System.Nullable(Of Double), ByVal OK_6 As Boolean, ByVal HauptArtikel_6 As Boolean, ByVal HKZ_7 As String, ByVal BestellNr_7 As String, ByVal Ek_7 As Global.System.Nullable(Of Double), ByVal OK_7 As Boolean, ByVal HauptArtikel_7 As Boolean, ByVal HKZ_8 As String, ByVal BestellNr_8 As String, ByVal Ek_8 As Global.System.Nullable(Of Double), ByVal OK_8 As Boolean, ByVal HauptArtikel_8 As Boolean, ByVal HKZ_9 As String, ByVal BestellNr_9 As String, ByVal Ek_9 As Global.System.Nullable(Of Double), ByVal OK_9 As Boolean, ByVal HauptArtikel_9 As Boolean, ByVal HKZ_10 As String, ByVal BestellNr_10 As String, ByVal Ek_10 As Global.System.Nullable(Of Double), ByVal OK_10 As Boolean, ByVal HauptArtikel_10 As Boolean, ByVal HKZ_11 As String, ByVal BestellNr_11 As String, ByVal Ek_11 As Global.System.Nullable(Of Double), ByVal OK_11 As Boolean, ByVal HauptArtikel_11 As Boolean, ByVal HKZ_12 As String, ByVal BestellNr_12 As String, ByVal Ek_12 As Global.System.Nullable(Of Double), ByVal OK_12 As Boolean, ByVal HauptArtikel_12 As Boolean, ByVal HKZ_13 As String, ByVal BestellNr_13 As String, ByVal Ek_13 As Global.System.Nullable(Of Double), ByVal OK_13 As Boolean, ByVal HauptArtikel_13 As Boolean, ByVal HKZ_14 As String, ByVal BestellNr_14 As String, ByVal Ek_14 As Global.System.Nullable(Of Double), ByVal OK_14 As Boolean, ByVal HauptArtikel_14 As Boolean, ByVal HKZ_15 As String, ByVal BestellNr_15 As String, ByVal Ek_15 As Global.System.Nullable(Of Double), ByVal OK_15 As Boolean, ByVal HauptArtikel_15 As Boolean, ByVal HKZ_16 As String, ByVal BestellNr_16 As String, ByVal Ek_16 As Global.System.Nullable(Of Double), ByVal OK_16 As Boolean, ByVal HauptArtikel_16 As Boolean, ByVal HKZ_17 As String, ByVal BestellNr_17 As String, ByVal Ek_17 As Global.System.Nullable(Of Double), ByVal OK_17 As Boolean, ByVal HauptArtikel_17 As Boolean, ByVal HKZ_18 As String, ByVal BestellNr_18 As String, ByVal Ek_18 As Global.System.Nullable(Of Double), ByVal OK_18 As Boolean, ByVal HauptArtikel_18 As Boolean, ByVal HKZ_19 As String, ByVal BestellNr_19 As String, ByVal Ek_19 As Global.System.Nullable(Of Double), ByVal OK_19 As Boolean, ByVal HauptArtikel_19 As Boolean, ByVal HKZ_20 As String, ByVal BestellNr_20 As String, ByVal Ek_20 As Global.System.Nullable(Of Double), ByVal OK_20 As Boolean, ByVal HauptArtikel_20 As Boolean, ByVal Original_ProgID As String, ByVal Original_Sort As String, ByVal Original_HKZ_1 As String, ByVal Original_BestellNr_1 As String, ByVal Original_Ek_1 As Global.System.Nullable(Of Double), ByVal Original_OK_1 As Boolean, ByVal Original_HauptArtikel_1 As Boolean, ByVal Original_HKZ_2 As String, ByVal Original_BestellNr_2 As String, ByVal Original_Ek_2 As Global.System.Nullable(Of Double), ByVal Original_OK_2 As Boolean, ByVal Original_HauptArtikel_2 As Boolean, ByVal Original_HKZ_3 As String, ByVal Original_BestellNr_3 As String, ByVal Original_Ek_3 As Global.System.Nullable(Of Double), ByVal Original_OK_3 As Boolean, ByVal Original_HauptArtikel_3 As Boolean, ByVal Original_HKZ_4 As String, ByVal Original_BestellNr_4 As String, ByVal Original_Ek_4 As Global.System.Nullable(Of Double), ByVal Original_OK_4 As Boolean, ByVal Original_HauptArtikel_4 As Boolean, ByVal Original_HKZ_5 As String, ByVal Original_BestellNr_5 As String, ByVal Original_Ek_5 As Global.System.Nullable(Of Double), ByVal Original_OK_5 As Boolean, ByVal Original_HauptArtikel_5 As Boolean, ByVal Original_HKZ_6 As String, ByVal Original_BestellNr_6 As String, ByVal Original_Ek_6 As Global.System.Nullable(Of Double), ByVal Original_OK_6 As Boolean, ByVal Original_HauptArtikel_6 As Boolean, ByVal Original_HKZ_7 As String, ByVal Original_BestellNr_7 As String, ByVal Original_Ek_7 As Global.System.Nullable(Of Double), ByVal Original_OK_7 As Boolean, ByVal Original_HauptArtikel_7 As Boolean, ByVal Original_HKZ_8 As String, ByVal Original_BestellNr_8 As String, ByVal Original_Ek_8 As Global.System.Nullable(Of Double), ByVal Original_OK_8 As Boolean, ByVal Original_HauptArtikel_8 As Boolean, ByVal Original_HKZ_9 As String, ByVal Original_BestellNr_9 As String, ByVal Original_Ek_9 As Global.System.Nullable(Of Double), ByVal Original_OK_9 As Boolean, ByVal Original_HauptArtikel_9 As Boolean, ByVal Original_HKZ_10 As String, ByVal Original_BestellNr_10 As String, ByVal Original_Ek_10 As Global.System.Nullable(Of Double), ByVal Original_OK_10 As Boolean, ByVal Original_HauptArtikel_10 As Boolean, ByVal Original_HKZ_11 As String, ByVal Original_BestellNr_11 As String, ByVal Original_Ek_11 As Global.System.Nullable(Of Double), ByVal Original_OK_11 As Boolean, ByVal Original_HauptArtikel_11 As Boolean, ByVal Original_HKZ_12 As String, ByVal Original_BestellNr_12 As String, ByVal Original_Ek_12 As Global.System.Nullable(Of Double), ByVal Original_OK_12 As Boolean, ByVal Original_HauptArtikel_12 As Boolean, ByVal Original_HKZ_13 As String, ByVal Original_BestellNr_13 As String, ByVal Original_Ek_13 As Global.System.Nullable(Of Double), ByVal Original_OK_13 As Boolean, ByVal Original_HauptArtikel_13 As Boolean, ByVal Original_HKZ_14 As String, ByVal Original_BestellNr_14 As String, ByVal Original_Ek_14 As Global.System.Nullable(Of Double), ByVal Original_OK_14 As Boolean, ByVal Original_HauptArtikel_14 As Boolean, ByVal Original_HKZ_15 As String, ByVal Original_BestellNr_15 As String, ByVal Original_Ek_15 As Global.System.Nullable(Of Double), ByVal Original_OK_15 As Boolean, ByVal Original_HauptArtikel_15 As Boolean, ByVal Original_HKZ_16 As String, ByVal Original_BestellNr_16 As String, ByVal Original_Ek_16 As Global.System.Nullable(Of Double), ByVal Original_OK_16 As Boolean, ByVal Original_HauptArtikel_16 As Boolean, ByVal Original_HKZ_17 As String, ByVal Original_BestellNr_17 As String, ByVal Original_Ek_17 As Global.System.Nullable(Of Double), ByVal Original_OK_17 As Boolean, ByVal Original_HauptArtikel_17 As Boolean, ByVal Original_HKZ_18 As String, ByVal Original_BestellNr_18 As String, ByVal Original_Ek_18 As Global.System.Nullable(Of Double), ByVal Original_OK_18 As Boolean, ByVal Original_HauptArtikel_18 As Boolean, ByVal Original_HKZ_19 As String, ByVal Original_BestellNr_19 As String, ByVal Original_Ek_19 As Global.System.Nullable(Of Double), ByVal Original_OK_19 As Boolean, ByVal Original_HauptArtikel_19 As Boolean, ByVal Original_HKZ_20 As String, ByVal Original_BestellNr_20 As String, ByVal Original_Ek_20 As Global.System.Nullable(Of Double), ByVal Original_OK_20 As Boolean, ByVal Original_HauptArtikel_20 As Boolean) As Integer
+            If (ProgID Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("ProgID")
+            Else
+                Me.Adapter.UpdateCommand.Parameters(0).Value = CType(ProgID,String)
+            End If
+            If (Sort Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("Sort")
+            Else
+                Me.Adapter.UpdateCommand.Parameters(1).Value = CType(Sort,String)
+            End If
+            If (HKZ_1 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(2).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(2).Value = CType(HKZ_1,String)
+            End If
+            If (BestellNr_1 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(3).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(3).Value = CType(BestellNr_1,String)
+            End If
+            If (Ek_1.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(4).Value = CType(Ek_1.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(4).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(5).Value = CType(OK_1,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(6).Value = CType(HauptArtikel_1,Boolean)
+            If (HKZ_2 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(7).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(7).Value = CType(HKZ_2,String)
+            End If
+            If (BestellNr_2 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(8).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(8).Value = CType(BestellNr_2,String)
+            End If
+            If (Ek_2.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(9).Value = CType(Ek_2.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(9).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(10).Value = CType(OK_2,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(11).Value = CType(HauptArtikel_2,Boolean)
+            If (HKZ_3 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(12).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(12).Value = CType(HKZ_3,String)
+            End If
+            If (BestellNr_3 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(13).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(13).Value = CType(BestellNr_3,String)
+            End If
+            If (Ek_3.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(14).Value = CType(Ek_3.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(14).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(15).Value = CType(OK_3,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(16).Value = CType(HauptArtikel_3,Boolean)
+            If (HKZ_4 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(17).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(17).Value = CType(HKZ_4,String)
+            End If
+            If (BestellNr_4 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(18).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(18).Value = CType(BestellNr_4,String)
+            End If
+            If (Ek_4.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(19).Value = CType(Ek_4.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(19).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(20).Value = CType(OK_4,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(21).Value = CType(HauptArtikel_4,Boolean)
+            If (HKZ_5 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(22).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(22).Value = CType(HKZ_5,String)
+            End If
+            If (BestellNr_5 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(23).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(23).Value = CType(BestellNr_5,String)
+            End If
+            If (Ek_5.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(24).Value = CType(Ek_5.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(24).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(25).Value = CType(OK_5,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(26).Value = CType(HauptArtikel_5,Boolean)
+            If (HKZ_6 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(27).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(27).Value = CType(HKZ_6,String)
+            End If
+            If (BestellNr_6 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(28).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(28).Value = CType(BestellNr_6,String)
+            End If
+            If (Ek_6.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(29).Value = CType(Ek_6.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(29).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(30).Value = CType(OK_6,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(31).Value = CType(HauptArtikel_6,Boolean)
+            If (HKZ_7 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(32).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(32).Value = CType(HKZ_7,String)
+            End If
+            If (BestellNr_7 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(33).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(33).Value = CType(BestellNr_7,String)
+            End If
+            If (Ek_7.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(34).Value = CType(Ek_7.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(34).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(35).Value = CType(OK_7,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(36).Value = CType(HauptArtikel_7,Boolean)
+            If (HKZ_8 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(37).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(37).Value = CType(HKZ_8,String)
+            End If
+            If (BestellNr_8 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(38).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(38).Value = CType(BestellNr_8,String)
+            End If
+            If (Ek_8.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(39).Value = CType(Ek_8.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(39).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(40).Value = CType(OK_8,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(41).Value = CType(HauptArtikel_8,Boolean)
+            If (HKZ_9 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(42).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(42).Value = CType(HKZ_9,String)
+            End If
+            If (BestellNr_9 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(43).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(43).Value = CType(BestellNr_9,String)
+            End If
+            If (Ek_9.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(44).Value = CType(Ek_9.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(44).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(45).Value = CType(OK_9,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(46).Value = CType(HauptArtikel_9,Boolean)
+            If (HKZ_10 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(47).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(47).Value = CType(HKZ_10,String)
+            End If
+            If (BestellNr_10 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(48).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(48).Value = CType(BestellNr_10,String)
+            End If
+            If (Ek_10.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(49).Value = CType(Ek_10.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(49).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(50).Value = CType(OK_10,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(51).Value = CType(HauptArtikel_10,Boolean)
+            If (HKZ_11 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(52).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(52).Value = CType(HKZ_11,String)
+            End If
+            If (BestellNr_11 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(53).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(53).Value = CType(BestellNr_11,String)
+            End If
+            If (Ek_11.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(54).Value = CType(Ek_11.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(54).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(55).Value = CType(OK_11,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(56).Value = CType(HauptArtikel_11,Boolean)
+            If (HKZ_12 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(57).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(57).Value = CType(HKZ_12,String)
+            End If
+            If (BestellNr_12 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(58).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(58).Value = CType(BestellNr_12,String)
+            End If
+            If (Ek_12.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(59).Value = CType(Ek_12.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(59).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(60).Value = CType(OK_12,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(61).Value = CType(HauptArtikel_12,Boolean)
+            If (HKZ_13 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(62).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(62).Value = CType(HKZ_13,String)
+            End If
+            If (BestellNr_13 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(63).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(63).Value = CType(BestellNr_13,String)
+            End If
+            If (Ek_13.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(64).Value = CType(Ek_13.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(64).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(65).Value = CType(OK_13,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(66).Value = CType(HauptArtikel_13,Boolean)
+            If (HKZ_14 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(67).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(67).Value = CType(HKZ_14,String)
+            End If
+            If (BestellNr_14 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(68).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(68).Value = CType(BestellNr_14,String)
+            End If
+            If (Ek_14.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(69).Value = CType(Ek_14.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(69).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(70).Value = CType(OK_14,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(71).Value = CType(HauptArtikel_14,Boolean)
+            If (HKZ_15 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(72).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(72).Value = CType(HKZ_15,String)
+            End If
+            If (BestellNr_15 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(73).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(73).Value = CType(BestellNr_15,String)
+            End If
+            If (Ek_15.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(74).Value = CType(Ek_15.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(74).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(75).Value = CType(OK_15,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(76).Value = CType(HauptArtikel_15,Boolean)
+            If (HKZ_16 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(77).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(77).Value = CType(HKZ_16,String)
+            End If
+            If (BestellNr_16 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(78).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(78).Value = CType(BestellNr_16,String)
+            End If
+            If (Ek_16.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(79).Value = CType(Ek_16.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(79).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(80).Value = CType(OK_16,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(81).Value = CType(HauptArtikel_16,Boolean)
+            If (HKZ_17 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(82).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(82).Value = CType(HKZ_17,String)
+            End If
+            If (BestellNr_17 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(83).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(83).Value = CType(BestellNr_17,String)
+            End If
+            If (Ek_17.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(84).Value = CType(Ek_17.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(84).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(85).Value = CType(OK_17,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(86).Value = CType(HauptArtikel_17,Boolean)
+            If (HKZ_18 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(87).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(87).Value = CType(HKZ_18,String)
+            End If
+            If (BestellNr_18 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(88).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(88).Value = CType(BestellNr_18,String)
+            End If
+            If (Ek_18.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(89).Value = CType(Ek_18.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(89).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(90).Value = CType(OK_18,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(91).Value = CType(HauptArtikel_18,Boolean)
+            If (HKZ_19 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(92).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(92).Value = CType(HKZ_19,String)
+            End If
+            If (BestellNr_19 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(93).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(93).Value = CType(BestellNr_19,String)
+            End If
+            If (Ek_19.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(94).Value = CType(Ek_19.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(94).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(95).Value = CType(OK_19,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(96).Value = CType(HauptArtikel_19,Boolean)
+            If (HKZ_20 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(97).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(97).Value = CType(HKZ_20,String)
+            End If
+            If (BestellNr_20 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(98).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(98).Value = CType(BestellNr_20,String)
+            End If
+            If (Ek_20.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(99).Value = CType(Ek_20.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(99).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(100).Value = CType(OK_20,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(101).Value = CType(HauptArtikel_20,Boolean)
+            If (Original_ProgID Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("Original_ProgID")
+            Else
+                Me.Adapter.UpdateCommand.Parameters(102).Value = CType(Original_ProgID,String)
+            End If
+            If (Original_Sort Is Nothing) Then
+                Throw New Global.System.ArgumentNullException("Original_Sort")
+            Else
+                Me.Adapter.UpdateCommand.Parameters(103).Value = CType(Original_Sort,String)
+            End If
+            If (Original_HKZ_1 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(104).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(105).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(104).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(105).Value = CType(Original_HKZ_1,String)
+            End If
+            If (Original_BestellNr_1 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(106).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(107).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(106).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(107).Value = CType(Original_BestellNr_1,String)
+            End If
+            If (Original_Ek_1.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(108).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(109).Value = CType(Original_Ek_1.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(108).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(109).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(110).Value = CType(Original_OK_1,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(111).Value = CType(Original_HauptArtikel_1,Boolean)
+            If (Original_HKZ_2 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(112).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(113).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(112).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(113).Value = CType(Original_HKZ_2,String)
+            End If
+            If (Original_BestellNr_2 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(114).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(115).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(114).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(115).Value = CType(Original_BestellNr_2,String)
+            End If
+            If (Original_Ek_2.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(116).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(117).Value = CType(Original_Ek_2.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(116).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(117).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(118).Value = CType(Original_OK_2,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(119).Value = CType(Original_HauptArtikel_2,Boolean)
+            If (Original_HKZ_3 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(120).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(121).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(120).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(121).Value = CType(Original_HKZ_3,String)
+            End If
+            If (Original_BestellNr_3 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(122).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(123).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(122).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(123).Value = CType(Original_BestellNr_3,String)
+            End If
+            If (Original_Ek_3.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(124).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(125).Value = CType(Original_Ek_3.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(124).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(125).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(126).Value = CType(Original_OK_3,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(127).Value = CType(Original_HauptArtikel_3,Boolean)
+            If (Original_HKZ_4 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(128).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(129).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(128).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(129).Value = CType(Original_HKZ_4,String)
+            End If
+            If (Original_BestellNr_4 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(130).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(131).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(130).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(131).Value = CType(Original_BestellNr_4,String)
+            End If
+            If (Original_Ek_4.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(132).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(133).Value = CType(Original_Ek_4.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(132).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(133).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(134).Value = CType(Original_OK_4,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(135).Value = CType(Original_HauptArtikel_4,Boolean)
+            If (Original_HKZ_5 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(136).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(137).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(136).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(137).Value = CType(Original_HKZ_5,String)
+            End If
+            If (Original_BestellNr_5 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(138).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(139).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(138).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(139).Value = CType(Original_BestellNr_5,String)
+            End If
+            If (Original_Ek_5.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(140).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(141).Value = CType(Original_Ek_5.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(140).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(141).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(142).Value = CType(Original_OK_5,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(143).Value = CType(Original_HauptArtikel_5,Boolean)
+            If (Original_HKZ_6 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(144).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(145).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(144).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(145).Value = CType(Original_HKZ_6,String)
+            End If
+            If (Original_BestellNr_6 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(146).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(147).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(146).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(147).Value = CType(Original_BestellNr_6,String)
+            End If
+            If (Original_Ek_6.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(148).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(149).Value = CType(Original_Ek_6.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(148).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(149).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(150).Value = CType(Original_OK_6,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(151).Value = CType(Original_HauptArtikel_6,Boolean)
+            If (Original_HKZ_7 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(152).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(153).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(152).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(153).Value = CType(Original_HKZ_7,String)
+            End If
+            If (Original_BestellNr_7 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(154).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(155).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(154).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(155).Value = CType(Original_BestellNr_7,String)
+            End If
+            If (Original_Ek_7.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(156).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(157).Value = CType(Original_Ek_7.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(156).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(157).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(158).Value = CType(Original_OK_7,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(159).Value = CType(Original_HauptArtikel_7,Boolean)
+            If (Original_HKZ_8 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(160).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(161).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(160).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(161).Value = CType(Original_HKZ_8,String)
+            End If
+            If (Original_BestellNr_8 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(162).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(163).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(162).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(163).Value = CType(Original_BestellNr_8,String)
+            End If
+            If (Original_Ek_8.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(164).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(165).Value = CType(Original_Ek_8.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(164).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(165).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(166).Value = CType(Original_OK_8,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(167).Value = CType(Original_HauptArtikel_8,Boolean)
+            If (Original_HKZ_9 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(168).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(169).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(168).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(169).Value = CType(Original_HKZ_9,String)
+            End If
+            If (Original_BestellNr_9 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(170).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(171).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(170).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(171).Value = CType(Original_BestellNr_9,String)
+            End If
+            If (Original_Ek_9.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(172).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(173).Value = CType(Original_Ek_9.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(172).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(173).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(174).Value = CType(Original_OK_9,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(175).Value = CType(Original_HauptArtikel_9,Boolean)
+            If (Original_HKZ_10 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(176).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(177).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(176).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(177).Value = CType(Original_HKZ_10,String)
+            End If
+            If (Original_BestellNr_10 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(178).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(179).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(178).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(179).Value = CType(Original_BestellNr_10,String)
+            End If
+            If (Original_Ek_10.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(180).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(181).Value = CType(Original_Ek_10.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(180).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(181).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(182).Value = CType(Original_OK_10,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(183).Value = CType(Original_HauptArtikel_10,Boolean)
+            If (Original_HKZ_11 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(184).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(185).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(184).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(185).Value = CType(Original_HKZ_11,String)
+            End If
+            If (Original_BestellNr_11 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(186).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(187).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(186).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(187).Value = CType(Original_BestellNr_11,String)
+            End If
+            If (Original_Ek_11.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(188).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(189).Value = CType(Original_Ek_11.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(188).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(189).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(190).Value = CType(Original_OK_11,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(191).Value = CType(Original_HauptArtikel_11,Boolean)
+            If (Original_HKZ_12 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(192).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(193).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(192).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(193).Value = CType(Original_HKZ_12,String)
+            End If
+            If (Original_BestellNr_12 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(194).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(195).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(194).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(195).Value = CType(Original_BestellNr_12,String)
+            End If
+            If (Original_Ek_12.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(196).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(197).Value = CType(Original_Ek_12.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(196).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(197).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(198).Value = CType(Original_OK_12,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(199).Value = CType(Original_HauptArtikel_12,Boolean)
+            If (Original_HKZ_13 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(200).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(201).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(200).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(201).Value = CType(Original_HKZ_13,String)
+            End If
+            If (Original_BestellNr_13 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(202).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(203).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(202).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(203).Value = CType(Original_BestellNr_13,String)
+            End If
+            If (Original_Ek_13.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(204).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(205).Value = CType(Original_Ek_13.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(204).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(205).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(206).Value = CType(Original_OK_13,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(207).Value = CType(Original_HauptArtikel_13,Boolean)
+            If (Original_HKZ_14 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(208).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(209).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(208).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(209).Value = CType(Original_HKZ_14,String)
+            End If
+            If (Original_BestellNr_14 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(210).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(211).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(210).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(211).Value = CType(Original_BestellNr_14,String)
+            End If
+            If (Original_Ek_14.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(212).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(213).Value = CType(Original_Ek_14.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(212).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(213).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(214).Value = CType(Original_OK_14,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(215).Value = CType(Original_HauptArtikel_14,Boolean)
+            If (Original_HKZ_15 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(216).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(217).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(216).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(217).Value = CType(Original_HKZ_15,String)
+            End If
+            If (Original_BestellNr_15 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(218).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(219).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(218).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(219).Value = CType(Original_BestellNr_15,String)
+            End If
+            If (Original_Ek_15.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(220).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(221).Value = CType(Original_Ek_15.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(220).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(221).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(222).Value = CType(Original_OK_15,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(223).Value = CType(Original_HauptArtikel_15,Boolean)
+            If (Original_HKZ_16 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(224).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(225).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(224).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(225).Value = CType(Original_HKZ_16,String)
+            End If
+            If (Original_BestellNr_16 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(226).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(227).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(226).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(227).Value = CType(Original_BestellNr_16,String)
+            End If
+            If (Original_Ek_16.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(228).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(229).Value = CType(Original_Ek_16.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(228).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(229).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(230).Value = CType(Original_OK_16,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(231).Value = CType(Original_HauptArtikel_16,Boolean)
+            If (Original_HKZ_17 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(232).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(233).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(232).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(233).Value = CType(Original_HKZ_17,String)
+            End If
+            If (Original_BestellNr_17 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(234).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(235).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(234).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(235).Value = CType(Original_BestellNr_17,String)
+            End If
+            If (Original_Ek_17.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(236).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(237).Value = CType(Original_Ek_17.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(236).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(237).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(238).Value = CType(Original_OK_17,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(239).Value = CType(Original_HauptArtikel_17,Boolean)
+            If (Original_HKZ_18 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(240).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(241).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(240).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(241).Value = CType(Original_HKZ_18,String)
+            End If
+            If (Original_BestellNr_18 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(242).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(243).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(242).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(243).Value = CType(Original_BestellNr_18,String)
+            End If
+            If (Original_Ek_18.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(244).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(245).Value = CType(Original_Ek_18.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(244).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(245).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(246).Value = CType(Original_OK_18,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(247).Value = CType(Original_HauptArtikel_18,Boolean)
+            If (Original_HKZ_19 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(248).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(249).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(248).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(249).Value = CType(Original_HKZ_19,String)
+            End If
+            If (Original_BestellNr_19 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(250).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(251).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(250).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(251).Value = CType(Original_BestellNr_19,String)
+            End If
+            If (Original_Ek_19.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(252).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(253).Value = CType(Original_Ek_19.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(252).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(253).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(254).Value = CType(Original_OK_19,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(255).Value = CType(Original_HauptArtikel_19,Boolean)
+            If (Original_HKZ_20 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(256).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(257).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(256).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(257).Value = CType(Original_HKZ_20,String)
+            End If
+            If (Original_BestellNr_20 Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(258).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(259).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(258).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(259).Value = CType(Original_BestellNr_20,String)
+            End If
+            If (Original_Ek_20.HasValue = true) Then
+                Me.Adapter.UpdateCommand.Parameters(260).Value = CType(0,Object)
+                Me.Adapter.UpdateCommand.Parameters(261).Value = CType(Original_Ek_20.Value,Double)
+            Else
+                Me.Adapter.UpdateCommand.Parameters(260).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(261).Value = Global.System.DBNull.Value
+            End If
+            Me.Adapter.UpdateCommand.Parameters(262).Value = CType(Original_OK_20,Boolean)
+            Me.Adapter.UpdateCommand.Parameters(263).Value = CType(Original_HauptArtikel_20,Boolean)
+            Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.UpdateCommand.Connection.State
+            If ((Me.Adapter.UpdateCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                        <> Global.System.Data.ConnectionState.Open) Then
+                Me.Adapter.UpdateCommand.Connection.Open
+            End If
+            Try 
+                Dim returnValue As Integer = Me.Adapter.UpdateCommand.ExecuteNonQuery
+                Return returnValue
+            Finally
+                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                    Me.Adapter.UpdateCommand.Connection.Close
+                End If
+            End Try
+        End Function
+        
+    End Class
+    
+End Namespace

@@ -1,0 +1,70 @@
+Imports Quatero.Basis.Forms
+
+Partial Class Krediuebersicht
+    Inherits EvrovanForm
+
+    Friend WithEvents grdOPs As Controls.EvrovanDataGridView
+    Friend WithEvents grpBetraege As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBoxLieferant As System.Windows.Forms.GroupBox
+    Friend WithEvents btnSuchMakros As System.Windows.Forms.Button
+    Friend WithEvents txtSuchBegriff As Controls.EvrovanTextBox
+    Friend WithEvents btnFunktionen As Controls.EvrovanButton
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents txtBankKontoNr As Controls.EvrovanTextBox
+    Friend WithEvents txtBLZ As Controls.EvrovanTextBox
+    Friend WithEvents txtBank As Controls.EvrovanTextBox
+    Friend WithEvents txtOrt As Controls.EvrovanTextBox
+    Friend WithEvents txtStraße As Controls.EvrovanTextBox
+    Friend WithEvents txtName2 As Controls.EvrovanTextBox
+    Friend WithEvents txtName1 As Controls.EvrovanTextBox
+    Friend WithEvents txtLiefNr As Controls.EvrovanTextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtSkontosatz As Controls.EvrovanTextBox
+    Friend WithEvents txtZahlziel As Controls.EvrovanTextBox
+    Friend WithEvents txtValutaDatum As Controls.ctlDatumEingabe
+    Friend WithEvents txtRechDatum As Controls.ctlDatumEingabe
+    Friend WithEvents txtBelegNr As Controls.EvrovanTextBox
+    Friend WithEvents txtRechNr As Controls.EvrovanTextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtFiBuKonto As Controls.EvrovanTextBox
+    Friend WithEvents chkBankeinzug As System.Windows.Forms.CheckBox
+    Friend WithEvents txtZahlzielDatum As Controls.ctlDatumEingabe
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents txtSkontozielDatum As Controls.ctlDatumEingabe
+    Friend WithEvents txtSkontoziel As Controls.EvrovanTextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents cmbUstSatz As System.Windows.Forms.ComboBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents cmbKST As Controls.EvrovanMCComboBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents cmbSachbearbeiter As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbKommission As Controls.EvrovanMCComboBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents txtOPBetrag As Controls.EvrovanTextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents txtZahlbetrag As Controls.EvrovanTextBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents txtGutschrift As Controls.EvrovanTextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents txtMinderung As Controls.EvrovanTextBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+End Class

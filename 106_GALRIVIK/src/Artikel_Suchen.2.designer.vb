@@ -1,0 +1,56 @@
+Partial Class Artikel_Suchen
+    Inherits Quatero.Basis.Forms.EvrovanForm
+
+    Friend WithEvents Suchbegriff As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents btnAnsicht_Spalten As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnAnsicht_Einzel As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnAnsicht_Liste As Quatero.Controls.EvrovanButton
+    Friend WithEvents grpAnsicht As Quatero.Controls.EvrovanGroupBox
+    Friend WithEvents btnSuchen As Quatero.Controls.EvrovanButton
+    Friend WithEvents grpSuchen As System.Windows.Forms.GroupBox
+    Friend WithEvents Einstellungen As System.Windows.Forms.Button
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents sfhSuchErgebnis As Quatero.Controls.SubFormHolder
+    Friend WithEvents ContainerHorizontal As Quatero.Controls.EvrovanSplitContainer
+    Friend WithEvents ContainerVertikal As Quatero.Controls.EvrovanSplitContainer
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents grdNotizZettel As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents grdWarenkorb As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bNavNotizzettel As Quatero.Controls.EvrovanBindingNavigator
+    Friend WithEvents NotizzettelSaetze As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents bNavArtikelÜbernahme As Quatero.Controls.EvrovanBindingNavigator
+    Friend WithEvents Warenkorb_Saetze As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnWarenkorbPosWeg As System.Windows.Forms.Button
+    Friend WithEvents EvrovanDataGridView1 As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents btnNotizClear As System.Windows.Forms.Button
+    Friend WithEvents btnNotizWeg As System.Windows.Forms.Button
+    Friend WithEvents InfoLeiste As Quatero.Controls.evrovanLabel
+    Friend WithEvents ThreadTimer As System.Windows.Forms.Timer
+    Friend WithEvents btnFilter_Ein As System.Windows.Forms.Button
+    Friend WithEvents sfh_ArtikelFilter As Quatero.Controls.SubFormHolder
+    Friend WithEvents btnFilter_Aus As System.Windows.Forms.Button
+    Friend WithEvents Notizzettel_Gesamtbetrag As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents Warenkorb_Gesamtbetrag As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents SuchAnbieter As System.Windows.Forms.BindingNavigator
+    Friend WithEvents cmd_Alle As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmd_Bratavan As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmd_Umbreit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmd_KOE As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmd_KNV As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmd_VLB As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmd_VLB_Schulbuch As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnWarenkorbClear As System.Windows.Forms.Button
+    Friend WithEvents cmd_Fernwartung As System.Windows.Forms.Button
+    Friend WithEvents cmd_SupportTicket As System.Windows.Forms.Button
+    Friend WithEvents cmd_NotizAusblenden As System.Windows.Forms.Button
+    Friend WithEvents cmd_NotizEinblenden As System.Windows.Forms.Button
+    Friend WithEvents cmd_Libras As System.Windows.Forms.ToolStripButton
+End Class

@@ -1,0 +1,56 @@
+Partial Class Artikel_Suchen
+    Inherits Quatero.Basis.Forms.EvrovanForm
+
+    Friend WithEvents cmd_AbeBooks As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnNewNotiz As System.Windows.Forms.Button
+    Friend WithEvents combo_Notizzettel As System.Windows.Forms.ComboBox
+    Friend WithEvents picture_Logo As System.Windows.Forms.PictureBox
+    Friend WithEvents cmd_Amazon As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmd_bla As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmd_ClearSuchbegriff As System.Windows.Forms.Button
+    Friend WithEvents btn_SucheAnhalten As System.Windows.Forms.Button
+    Friend WithEvents cmd_Booklooker As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmd_ShowSearchHistory As System.Windows.Forms.Button
+    Friend WithEvents list_SearchHistory As System.Windows.Forms.ListBox
+    Friend WithEvents cmd_Bestellen As System.Windows.Forms.Button
+    Friend WithEvents TrayIcon As System.Windows.Forms.NotifyIcon
+    Friend WithEvents ContextMenuTrayIcon As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ÖfnnenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BeendenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnAnsicht_SlideShow As System.Windows.Forms.Button
+    Friend WithEvents cmd_ISBNStapel As System.Windows.Forms.Button
+    Friend WithEvents cmd_ISBNStapel2 As System.Windows.Forms.Button
+    Friend WithEvents cmd_ISBNStapel3 As System.Windows.Forms.Button
+    Friend WithEvents cmd_BestellmodulAnzeigen As System.Windows.Forms.Button
+    Friend WithEvents cmd_KNVBG As System.Windows.Forms.ToolStripButton
+    Friend WithEvents picture_LoadWait As System.Windows.Forms.PictureBox
+    Friend WithEvents cmd_Export As System.Windows.Forms.Button
+    Friend WithEvents cmd_LokaleNotizzettelLaden As Button
+    Friend WithEvents cmd_GlobaleNotizzettelLaden As Button
+    Friend WithEvents cmd_BestInfoBearbeiten As Button
+    Friend WithEvents btn_benutzergruppenwahl As Button
+    Friend WithEvents check_Volltext As CheckBox
+    Friend WithEvents cmd_HOME As ToolStripDropDownButton
+    Friend WithEvents tsmi_Einstellungen As ToolStripMenuItem
+    Friend WithEvents QuicklinksToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents HilfeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SupportticketAuslösenToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents FernwartungStartenToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents GALRIVIKBeendenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents KönemannWebsiteToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents KönemannConnectToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As ToolStripSeparator
+    Friend WithEvents BratavanWebsiteToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents BratavanConnectToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As ToolStripSeparator
+    Friend WithEvents UmbreitWebsiteToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents UbitWebToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As ToolStripSeparator
+    Friend WithEvents KNVWebsiteToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PCBISToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As ToolStripSeparator
+    Friend WithEvents VLBWebsiteToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents FunktionenToolStripMenuItem As ToolStripMenuItem
+End Class

@@ -1,0 +1,53 @@
+Partial Class Artikel_Suchen_Einzel
+    Inherits Quatero.Basis.Forms.EvrovanForm
+
+    Friend WithEvents bNavArtikel As Quatero.Controls.EvrovanBindingNavigator
+    Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BS_Artikel As System.Windows.Forms.BindingSource
+    Friend WithEvents BS_Warengruppen As System.Windows.Forms.BindingSource
+    Friend WithEvents grdArtikel As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents lbl_Detaill_ArtikelNr As System.Windows.Forms.Label
+    Friend WithEvents cntHaupt As Quatero.Controls.EvrovanSplitContainer
+    Friend WithEvents FlowPanel_Detaill As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents lbl_Detaill_BSNr As System.Windows.Forms.Label
+    Friend WithEvents lbl_Detaill_ISBN As System.Windows.Forms.Label
+    Friend WithEvents lbl_PreisA As System.Windows.Forms.Label
+    Friend WithEvents lbl_MengeAufLager As System.Windows.Forms.Label
+    Friend WithEvents lbl_PreisD As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents lbl_verfuegbar As System.Windows.Forms.Label
+    Friend WithEvents lbl_MengeLieferbar As System.Windows.Forms.Label
+    Friend WithEvents lbl_PreisCH As System.Windows.Forms.Label
+    Friend WithEvents ID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Menge As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Kurztext As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents UnterBestellnr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents UnterHKZ As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Lfdnr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Picture_Produkttyp As System.Windows.Forms.PictureBox
+    Friend WithEvents Picture_main As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents Detaill_PDF As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Detaill_ISBN As System.Windows.Forms.TextBox
+    Friend WithEvents Detaill_BestNr As System.Windows.Forms.TextBox
+    Friend WithEvents Detaill_EAN As System.Windows.Forms.TextBox
+    Friend WithEvents Detaill_PreisA As System.Windows.Forms.TextBox
+    Friend WithEvents Detaill_AufLager As System.Windows.Forms.TextBox
+    Friend WithEvents Detaill_PreisD As System.Windows.Forms.TextBox
+    Friend WithEvents Detaill_verfuegbar As System.Windows.Forms.TextBox
+    Friend WithEvents Detaill_MengeLieferbar As System.Windows.Forms.TextBox
+    Friend WithEvents Detaill_PreisCH As System.Windows.Forms.TextBox
+    Friend WithEvents Detaill_Video As System.Windows.Forms.TextBox
+    Friend WithEvents Detaill_Audio As System.Windows.Forms.TextBox
+    Friend WithEvents cmd_weitereBilder As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,63 @@
+''' <summary>
+''' Every member has an explicit number, dense from 0 to 56, so reordering lines keeps the values.
+''' Erscheinungsjahr (20) and ErscheinungsjahrVonBis (16) are separate members.
+''' </summary>
+Public Enum FilterTextBoxes
+    SuchIndex = 0
+    Kondition = 1
+    Marke = 2
+    Stadt = 3
+    Komponist = 4
+    Konduktor = 5
+    Hersteller = 6
+    Musiklabel = 7
+    Nutzerwertung = 8
+    Regisseur = 9
+    Kuenstler = 10
+    Schulbuchnumer = 11
+    PreisVonBis = 12
+    JahrVonBis = 13
+    AlterVonBis = 14
+    WarengruppeVonBis = 15
+    ErscheinungsjahrVonBis = 16
+    Aenderungsdatum = 17
+    ZugangsdatumVonBis = 18
+    MassstabVonBis = 19
+    Erscheinungsjahr = 20
+    Volltext = 21
+    MusikFormat = 22
+    FilmFormat = 23
+    Produkttyp = 24
+    Schlagwort = 25
+    Verlag = 26
+    Reihe = 27
+    Titel = 28
+    Sprache = 29
+    ISBN = 30
+    Sachgruppe = 31
+    Warengruppe = 32
+    Sortierung = 33
+    AllgemeineSuche = 34
+    Sprachschluessel = 35
+    Laenderkennschluessel = 36
+    Band = 37
+    Titelart = 38
+    Einband = 39
+    Titelkategorisierung = 40
+    DDCSachgruppe = 41
+    Teilschlagwort = 42
+    Autor = 43
+    Stichwort = 44
+    Meldeschluessel = 45
+    KoenemannNr = 46
+    KNVNr = 47
+    EAN = 48
+    Reihenkuerzel = 49
+    Untertitel = 50
+    Autorteile = 51
+    AutorPhonetisch = 52
+    StichwortPhonetisch = 53
+    Schlagwortkette = 54
+    BestellNr = 55
+    Auslieferung = 56
+End Enum

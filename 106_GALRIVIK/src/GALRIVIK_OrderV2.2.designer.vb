@@ -1,0 +1,55 @@
+Partial Class GALRIVIK_OrderV2
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents grdOrders As Global.Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents VorgangMenue As System.Windows.Forms.BindingNavigator
+    Friend WithEvents cmd_BestellungLöschen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmd_Exit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents grdPositionen As Global.Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents cmd_Bestellen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents lbl_Gesamtpreis As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cmd_Wareneingang As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents cmd_NeuBestellen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PositionenMenue As System.Windows.Forms.BindingNavigator
+    Friend WithEvents cmd_Position_Bearbeiten As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmd_Position_BestandabfrageStarten As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmd_Position_DetaillsAnzeigen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmd_Position_ShowInfo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmd_Position_Loeschen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents txtSearch As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents cmd_SearchForOrders As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmd_AbholscheinDrucken As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmd_FilterErweitert As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmd_Archivieren As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmd_ClearFilter As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmb_StatusFilter As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents cmd_KOECONNECT As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmd_HOME As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents DatenbankfunktionenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsb_DatenbankBereinigen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BearbeitenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AktuellerVorgangToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsb_BestandsabfrageVorgang As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsb_EditCurPos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsb_BestandsabfrageCurPos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BestellmodulSchließenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsb_BestelldetailsCurPos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsb_DeleteCurPos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsb_DetailsCurPos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsb_BestelllisteDrucken As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DruckfunktionenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsb_Druck_Verlagsbestellungen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsb_Druck_Vormerkungen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsb_Druck_Lagerbestellungen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsb_Druck_Kundenreservierungen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsb_CopyVorgang As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DatenbankSichernToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsb_schnellerfassung As System.Windows.Forms.ToolStripButton
+    Friend WithEvents LfdNrIntern As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class
