@@ -25,5 +25,10 @@ namespace Quatero.Basis.Interfaces
         string TypeCode { get; set; }
         string IssuerAssignedID { get; set; }
         bool MimeCode_Ok { get; }
+        bool Modified { get; }
+        bool FileExists { get; }
+        string FilenameAllgemein();
+        void ZUGFeRDDatenChanged();
+        void RaiseEvent_ZUGFeRDBegingungenErfuelltChanged();
     }
 }

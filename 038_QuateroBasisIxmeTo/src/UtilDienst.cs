@@ -94,6 +94,18 @@ namespace Quatero.Basis.IxmeTo
         }
 
         /// <summary>
+        /// Deletes all files and subfolders inside Pfad; the folder itself stays, so the caller
+        /// can remove it with RmDir.
+        /// </summary>
+        public static void DeletePath(string Pfad)
+        {
+            foreach (string Datei in Directory.GetFiles(Pfad))
+                File.Delete(Datei);
+            foreach (string Ordner in Directory.GetDirectories(Pfad))
+                Directory.Delete(Ordner, true);
+        }
+
+        /// <summary>
         /// Wraps an argument in double quotes for the command line; inner quotes are dropped so
         /// they cannot end the quoted argument early, and null becomes "".
         /// </summary>

@@ -106,6 +106,21 @@ namespace Quatero.Basis.IxmeTo {
          
 
         /// <summary>
+        /// Returns the whole text of the file, read as UTF-8 unless a byte-order mark names another
+        /// encoding; any failure, such as a missing file, gives "".
+        /// </summary>
+        public static string FileToString(string FileName) {
+            try {
+                using (StreamReader sr = new StreamReader(FileName)) {
+                    return sr.ReadToEnd();
+                }
+            }
+            catch (Exception) {
+                return "";
+            }
+        }
+
+        /// <summary>
         /// One centimetre is taken as 567 twips (1440 per inch / 2.54 ≈ 566.9); for example 2.5 cm
         /// gives 1417.5, which rounds to even, giving 1418.
         /// </summary>

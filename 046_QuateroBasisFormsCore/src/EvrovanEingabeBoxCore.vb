@@ -109,12 +109,12 @@ Public Class EvrovanEingabeBoxCore
         ''' Gibt den Formularinhalt zurück, wenn die Form mit OK beendet wurde,
         ''' andernfalls den Vorschlagtext (Abbrechen) bzw. eine leere Zeichenfolge
         ''' </summary>
-        Public Property ResultText As String Implements Datentypen.IEvrovanEingabeBoxCoreResult.ResultText
+        Public Property ResultText As String Implements IEvrovanEingabeBoxCoreResult.ResultText
 
         ''' <summary>
         ''' Gibt zurück auf welchem weg die Form geschlossen wurde (OK oder Abbruch)
         ''' </summary>
-        Public Property DialogResult As System.Windows.Forms.DialogResult Implements Datentypen.IEvrovanEingabeBoxCoreResult.DialogResult
+        Public Property DialogResult As System.Windows.Forms.DialogResult Implements IEvrovanEingabeBoxCoreResult.DialogResult
     End Class
 
 End Class

@@ -116,7 +116,7 @@ Public Class EvrovanFormCore
 		SetFormDesign()
 
 		' With SaveNone nothing is restored and the last window state keeps its default value.
-		If Not m_EvrovanFormWindowSaveOption = Quatero.Basis.Datentypen.UtilFormWindowSaveOption.SaveNone Then
+		If Not m_EvrovanFormWindowSaveOption = UtilFormWindowSaveOption.SaveNone Then
 			UtilFormCore.RestoreWindow(Me, m_EvrovanFormInAccessMDI)
 			Me.EvrovanFormLastWindowState = Me.WindowState
 		End If

@@ -94,7 +94,7 @@ Public Class EvrovanFormMouseDownOption
         ''' Auslöser dienen.
         ''' </summary>
         ''' -----------------------------------------------------------------------------
-        <System.ComponentModel.RefreshProperties(ComponentModel.RefreshProperties.Repaint), System.ComponentModel.NotifyParentProperty(True), _
+        <System.ComponentModel.RefreshProperties(System.ComponentModel.RefreshProperties.Repaint), System.ComponentModel.NotifyParentProperty(True), _
         System.ComponentModel.DefaultValue(GetType(Boolean), "True")> _
         Public Property TriggerForm() As Boolean
                 Get
@@ -121,7 +121,7 @@ Public Class EvrovanFormMouseDownOption
         ''' Auslöser auf SubFormMDIChild
         ''' </summary>
         ''' -----------------------------------------------------------------------------
-        <System.ComponentModel.RefreshProperties(ComponentModel.RefreshProperties.Repaint), System.ComponentModel.NotifyParentProperty(True), _
+        <System.ComponentModel.RefreshProperties(System.ComponentModel.RefreshProperties.Repaint), System.ComponentModel.NotifyParentProperty(True), _
         System.ComponentModel.DefaultValue(GetType(Boolean), "True")> _
         Public Property TriggerSubForm() As Boolean
                 Get
@@ -137,7 +137,7 @@ Public Class EvrovanFormMouseDownOption
         ''' Auslöser auf DataGridView
         ''' </summary>
         ''' -----------------------------------------------------------------------------
-        <System.ComponentModel.RefreshProperties(ComponentModel.RefreshProperties.Repaint), System.ComponentModel.NotifyParentProperty(True), _
+        <System.ComponentModel.RefreshProperties(System.ComponentModel.RefreshProperties.Repaint), System.ComponentModel.NotifyParentProperty(True), _
         System.ComponentModel.DefaultValue(GetType(Boolean), "False")> _
         Public Property TriggerDataGridView() As Boolean
                 Get
@@ -156,7 +156,7 @@ Public Class EvrovanFormMouseDownOption
         ''' Auslöser auf Label
         ''' </summary>
         ''' -----------------------------------------------------------------------------
-        <System.ComponentModel.RefreshProperties(ComponentModel.RefreshProperties.Repaint), System.ComponentModel.NotifyParentProperty(True), _
+        <System.ComponentModel.RefreshProperties(System.ComponentModel.RefreshProperties.Repaint), System.ComponentModel.NotifyParentProperty(True), _
         System.ComponentModel.DefaultValue(GetType(Boolean), "True")> _
         Public Property TriggerLabel() As Boolean
                 Get
@@ -172,7 +172,7 @@ Public Class EvrovanFormMouseDownOption
         ''' Auslöser auf Panel
         ''' </summary>
         ''' -----------------------------------------------------------------------------
-        <System.ComponentModel.RefreshProperties(ComponentModel.RefreshProperties.Repaint), System.ComponentModel.NotifyParentProperty(True), _
+        <System.ComponentModel.RefreshProperties(System.ComponentModel.RefreshProperties.Repaint), System.ComponentModel.NotifyParentProperty(True), _
         System.ComponentModel.DefaultValue(GetType(Boolean), "True")> _
         Public Property TriggerPanel() As Boolean
                 Get
@@ -188,7 +188,7 @@ Public Class EvrovanFormMouseDownOption
         ''' Auslöser auf SplitterPanel
         ''' </summary>
         ''' -----------------------------------------------------------------------------
-        <System.ComponentModel.RefreshProperties(ComponentModel.RefreshProperties.Repaint), System.ComponentModel.NotifyParentProperty(True), _
+        <System.ComponentModel.RefreshProperties(System.ComponentModel.RefreshProperties.Repaint), System.ComponentModel.NotifyParentProperty(True), _
         System.ComponentModel.DefaultValue(GetType(Boolean), "True")> _
         Public Property TriggerSplitterPanel() As Boolean
                 Get
@@ -204,7 +204,7 @@ Public Class EvrovanFormMouseDownOption
         ''' Auslöser auf TabPage
         ''' </summary>
         ''' -----------------------------------------------------------------------------
-        <System.ComponentModel.RefreshProperties(ComponentModel.RefreshProperties.Repaint), System.ComponentModel.NotifyParentProperty(True), _
+        <System.ComponentModel.RefreshProperties(System.ComponentModel.RefreshProperties.Repaint), System.ComponentModel.NotifyParentProperty(True), _
         System.ComponentModel.DefaultValue(GetType(Boolean), "True")> _
         Public Property TriggerTabPage() As Boolean
                 Get
@@ -220,7 +220,7 @@ Public Class EvrovanFormMouseDownOption
         ''' Auslöser auf GroupBox
         ''' </summary>
         ''' -----------------------------------------------------------------------------
-        <System.ComponentModel.RefreshProperties(ComponentModel.RefreshProperties.Repaint), System.ComponentModel.NotifyParentProperty(True), _
+        <System.ComponentModel.RefreshProperties(System.ComponentModel.RefreshProperties.Repaint), System.ComponentModel.NotifyParentProperty(True), _
         System.ComponentModel.DefaultValue(GetType(Boolean), "True")> _
         Public Property TriggerGroupBox() As Boolean
                 Get
@@ -236,7 +236,7 @@ Public Class EvrovanFormMouseDownOption
         ''' Auslöser auf TreeView
         ''' </summary>
         ''' -----------------------------------------------------------------------------
-        <System.ComponentModel.RefreshProperties(ComponentModel.RefreshProperties.Repaint), System.ComponentModel.NotifyParentProperty(True), _
+        <System.ComponentModel.RefreshProperties(System.ComponentModel.RefreshProperties.Repaint), System.ComponentModel.NotifyParentProperty(True), _
         System.ComponentModel.DefaultValue(GetType(Boolean), "False")> _
         Public Property TriggerTreeView() As Boolean
                 Get
@@ -253,7 +253,7 @@ Public Class EvrovanFormMouseDownOption
         ''' z.B: Button,ComboBox .....
         ''' </summary>
         ''' -----------------------------------------------------------------------------
-        <System.ComponentModel.DesignerSerializationVisibility(ComponentModel.DesignerSerializationVisibility.Hidden)> _
+        <System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden)> _
         Public Property DoNotTriggerControls() As System.Collections.Generic.List(Of System.Windows.Forms.Control)
                 Get
                         ' The live list is returned, not a copy, so callers add and remove
@@ -274,7 +274,7 @@ Public Class EvrovanFormMouseDownOption
         ''' Capturieren vom Form-MouseDown-Event
         ''' </summary>
         ''' -----------------------------------------------------------------------------
-        <System.ComponentModel.DesignerSerializationVisibility(ComponentModel.DesignerSerializationVisibility.Hidden)> _
+        <System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden)> _
         Public Property MouseDownEvent() As System.Windows.Forms.MouseEventHandler
                 Get
                         ' This is hidden from designer serialization too, so the handler

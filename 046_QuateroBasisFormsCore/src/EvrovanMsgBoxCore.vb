@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 Imports Quatero.Basis.IxmeTo
-Imports Quatero.Basis.DbConnect
+Imports Quatero.Basis.FormsCore.DbConnect
 Imports Quatero.Basis.Datentypen
 Imports Quatero.Basis.Registry
 

@@ -3,8 +3,8 @@ Imports System.Collections.ObjectModel
 Imports System.Data.SqlClient
 Imports System.Windows.Forms
 
-Imports Quatero.Basis.UtilDouble
-Imports Quatero.Basis.UtilInt
+Imports Quatero.Basis.Datentypen.UtilDouble
+Imports Quatero.Basis.Datentypen.UtilInt
 Imports Quatero.Basis.Interfaces
 
 Public Class clsRundung

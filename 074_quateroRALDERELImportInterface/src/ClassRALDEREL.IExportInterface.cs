@@ -18,5 +18,10 @@ namespace quatero.RALDEREL.ImportInterface
         /// </summary>
         /// <returns>Text für den Menüpunkt</returns>
         string MenuBezeichnung();
+
+        /// <summary>
+        /// Import-AddIn, an das der Export die Kapitelstruktur übergibt (SetKapitel)
+        /// </summary>
+        IInterface objParentClass { get; set; }
     }
 }
