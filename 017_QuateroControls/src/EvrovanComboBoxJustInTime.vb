@@ -169,7 +169,7 @@ Public Class EvrovanComboBoxJustInTime
     Private Function GetKeyText(e As KeyEventArgs) As String
         If (e.KeyValue >= 48 AndAlso e.KeyValue <= 57) _
         OrElse (e.KeyValue >= 96 AndAlso e.KeyValue <= 105) Then
-            Return Right(e.KeyCode.ToString(), 1)
+            Return Strings.Right(e.KeyCode.ToString(), 1)
         Else
             Select Case e.KeyValue
                 Case 106

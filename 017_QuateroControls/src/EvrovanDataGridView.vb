@@ -324,7 +324,7 @@ Public Class EvrovanDataGridView
 
                 Dim mcComboBoxCol = GetItemToMCComboColumn(CurrentCell.OwningColumn.Name)
 
-                For Each item In editControl.Items
+                For Each item As Object In editControl.Items
                     If CStr(Quatero.Basis.Datentypen.ObjectGenerator.GetPropertyValue(item, mcComboBoxCol.DisplayMember, mcComboBoxCol.Type)) = value Then
                         found = True
                         Exit For
@@ -389,7 +389,7 @@ Public Class EvrovanDataGridView
 Konvert:
                                 Dim found As Boolean = False
 
-                                For Each item In c.Items
+                                For Each item As Object In c.Items
                                     If CStr(Quatero.Basis.Datentypen.ObjectGenerator.GetPropertyValue(item, mcComboBoxCol.DisplayMember, mcComboBoxCol.Type)) = value Then
                                         found = True
                                         Exit For

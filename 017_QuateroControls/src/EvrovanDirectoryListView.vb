@@ -794,7 +794,7 @@ Public Class EvrovanDirectoryListView
             If File.Exists(myNewFile) Then
                 ' Declining the overwrite leaves without reloading; Finally still restores the
                 ' cursor.
-                If EvrovanMsgBoxCore.Show("Die Zieldatei '" & myNewFile & "' existiert bereits." & vbNewLine & "Soll die Datei überschrieben werden?", EvrovanMsgBoxCoreStyle.Frage_JaNein, "Überschreiben", "Abbrechen", "Frage") = EvrovanMsgBoxCoreResult.Ja Then
+                If EvrovanMsgBoxCore.Show("Die Zieldatei '" & myNewFile & "' existiert bereits." & vbNewLine & "Soll die Datei überschrieben werden?", EvrovanMsgBoxCoreStyle.ButtonYesNo, "Überschreiben", "Abbrechen", "Frage") = EvrovanMsgBoxCoreResult.EvrovanYes Then
                     File.Copy(myFile, myNewFile, True)
                 Else
                     Exit Sub
@@ -849,7 +849,7 @@ Public Class EvrovanDirectoryListView
 
                     Dim myNewFile As String = Me.EvrovanDirectory & myName
                     If File.Exists(myNewFile) Then
-                        If EvrovanMsgBoxCore.Show("Die Zieldatei '" & myNewFile & "' existiert bereits." & vbNewLine & "Soll die Datei überschrieben werden?", EvrovanMsgBoxCoreStyle.Frage_JaNein, "Überschreiben", "Abbrechen", "Frage") <> EvrovanMsgBoxCoreResult.Ja Then
+                        If EvrovanMsgBoxCore.Show("Die Zieldatei '" & myNewFile & "' existiert bereits." & vbNewLine & "Soll die Datei überschrieben werden?", EvrovanMsgBoxCoreStyle.ButtonYesNo, "Überschreiben", "Abbrechen", "Frage") <> EvrovanMsgBoxCoreResult.EvrovanYes Then
                             Exit Sub
                         End If
                     End If
@@ -907,8 +907,8 @@ Public Class EvrovanDirectoryListView
             Dim myName As String = GetFileName(myPath)
 
             If (EvrovanMsgBoxCore.Show("Auswahl '" & myName & "' wirklich entfernen?",
-                EvrovanMsgBoxCoreStyle.Frage_JaNein, "Entfernen", "Nicht entfernen",
-                Me.EvrovanRegistryKey, "Entfernen", "Datei entfernen") = EvrovanMsgBoxCoreResult.Ja) Then
+                EvrovanMsgBoxCoreStyle.ButtonYesNo, "Entfernen", "Nicht entfernen",
+                Me.EvrovanRegistryKey, "Entfernen", "Datei entfernen") = EvrovanMsgBoxCoreResult.EvrovanYes) Then
                 If File.Exists(myPath) Then
                     Try
                         File.Delete(myPath)

@@ -239,7 +239,7 @@ Partial Public Class EvrovanIntelliSenseDropDown
         ' The box text is set before TextFromDropDownChanged runs, and the drop-down is closed
         ' last.
         If _Grid.SelectedRows.Count > 0 AndAlso _Grid.SelectedRows(0).Cells.Count > 0 Then
-            _Text = NZ(_Grid.SelectedRows(0).Cells(0).Value)
+            _Text = UtilString.NZ(_Grid.SelectedRows(0).Cells(0).Value)
             If EvrovanParentTextBox IsNot Nothing Then
                 Dim values As List(Of Object) = New List(Of Object)
                 values.Clear()
@@ -293,7 +293,7 @@ Partial Public Class EvrovanIntelliSenseDropDown
         Dim _Grid As DataGridView = Me.EvrovanIntelliSenseGrids(ctlIntelliTabs.SelectedIndex)
         Dim _bs As BindingSource = TryCast(_Grid.DataSource, BindingSource)
         If _bs Is Nothing Then Exit Sub
-        If IsStringLeer(FilterText) Then
+        If UtilString.IsStringLeer(FilterText) Then
             _bs.RemoveFilter()
             Exit Sub
         End If

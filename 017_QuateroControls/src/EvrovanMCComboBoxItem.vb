@@ -19,6 +19,13 @@ Public Class EvrovanMCComboBoxItem
         MyBase.Text = C1
     End Sub
 
+    ''' <summary>
+    ''' The first column, so a combo box whose DisplayMember names no property still shows it.
+    ''' </summary>
+    Public Overrides Function ToString() As String
+        Return Col1
+    End Function
+
     Private Overloads Function CompareTo(ByVal obj As Object) As Integer Implements IComparable.CompareTo
         ' A null argument returns 1, so an item always sorts after Nothing. Anything that is not
         ' an EvrovanMCComboBoxItem fails the cast below.

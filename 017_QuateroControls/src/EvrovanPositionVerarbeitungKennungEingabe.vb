@@ -34,10 +34,21 @@ Public Class EvrovanPositionVerarbeitungKennungEingabe
     Public ReadOnly Property KennungString() As String
         Get
             Dim strKennung As String = ""
-            Quatero.Basis.evrovanProjektauftrag.AB_KennungStringCheck(strKennung, Me.GetKennung)
+            KennungStringCheck(strKennung, Me.GetKennung)
             Return strKennung
         End Get
     End Property
+
+    ''' <summary>
+    ''' Quatero.Basis.evrovanProjektauftrag.AB_KennungStringCheck, called late bound: Quatero.Basis
+    ''' uses this part, so this part cannot reference it back.
+    ''' </summary>
+    Private Shared Sub KennungStringCheck(ByRef KennungSt As String, ByVal Kennung As Integer)
+        Dim Argumente() As Object = {KennungSt, Kennung}
+        Type.GetType("Quatero.Basis.evrovanProjektauftrag, Quatero.Basis", True).InvokeMember("AB_KennungStringCheck", _
+            Reflection.BindingFlags.InvokeMethod Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static, Nothing, Nothing, Argumente)
+        KennungSt = CStr(Argumente(0))
+    End Sub
 
     Public ReadOnly Property AuswahlBestätigt() As Boolean
         Get

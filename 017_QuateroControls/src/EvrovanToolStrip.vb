@@ -45,7 +45,7 @@ Public Class EvrovanToolStrip
         ' Win7 and XP get Professional. Every other value reported by GetBetriebsSystem gets
         ' System.
         Select Case UtilSystem.GetBetriebsSystem
-            Case UtilSystem.BetriebsSystem.Win7, UtilSystem.BetriebsSystem.XP
+            Case UtilSystem.BetriebsSystem.Windows7_Server2008R2, UtilSystem.BetriebsSystem.WindowsXP
                 RenderMode = ToolStripRenderMode.Professional
             Case Else
                 RenderMode = ToolStripRenderMode.System
