@@ -136,10 +136,11 @@ Public Class SqlConnect
     End Function
 
     Public Shared Function GetConnectionString() As String
+        ' No "Asynchronous Processing": the client ignores it since .NET 4.5 and Mono's rejects it.
         If s_AccessApplication Is Nothing Then
-            Return s_ConnectionString & ";Asynchronous Processing=true"
+            Return s_ConnectionString
         Else
-            Return CStr(s_AccessApplication.Run("AccessGetADOConnection")) & ";Asynchronous Processing=true"
+            Return CStr(s_AccessApplication.Run("AccessGetADOConnection"))
         End If
     End Function
 

@@ -1,0 +1,1062 @@
+-- Schema of the Quatero database (default name "evrovan"), in T-SQL, in its plainest working form:
+-- the tables, views and procedures that the code reads and writes. Columns come from the
+-- TableAdapters' table mappings and commands and from the SQL in the code. Grows with the parts.
+-- Create an empty database: mono bin/SqlServer/SqlServer.exe create <data dir>/evrovan.db database/Quatero.sql
+
+-- Settings of the program: one row per setting (Vorgabe, 068), Wert as text.
+CREATE TABLE Vorgaben (
+    [Feldname] nvarchar(255) NOT NULL PRIMARY KEY,
+    [Wert] ntext NULL)
+GO
+-- Access rights of the program's users (ZugriffRecht, 049): one row per user (Nummer) and right.
+CREATE TABLE ZugriffsRechte (
+    [Nummer] int NOT NULL,
+    [RechtID] int NOT NULL,
+    [Berechtigt] bit NOT NULL DEFAULT (0),
+    PRIMARY KEY ([Nummer], [RechtID]))
+GO
+-- Number ranges per client (Nummernkreise, 049); the last number given of each kind.
+CREATE TABLE Nummernkreise (
+    [Mandant] int NOT NULL PRIMARY KEY,
+    [Bezeichnung] nvarchar(50) NULL,
+    [RechnungsNummer] nvarchar(20) NULL, [AngebotsNummer] nvarchar(20) NULL, [AuftragsNummer] nvarchar(20) NULL,
+    [LieferscheinNummer] nvarchar(20) NULL, [GutschriftsNummer] nvarchar(20) NULL, [VorgangsNummer] nvarchar(20) NULL,
+    [WartungsRechnungsNummer] nvarchar(20) NULL, [ArbeitsAuftragsNummer] nvarchar(20) NULL, [OnlineNummer] nvarchar(20) NULL,
+    [WartungsAuftragsNummer] nvarchar(20) NULL, [KassenGutschriftNummer] nvarchar(20) NULL, [BestellVorgangsNummer] nvarchar(20) NULL,
+    [PreisSpiegelNummer] nvarchar(20) NULL, [KassenBeleg] nvarchar(20) NULL, [ProjektauftragsNummer] nvarchar(20) NULL,
+    [KreditorenBelegNummer] nvarchar(20) NULL)
+GO
+-- Cost bookings of projects (Kostenüberwachung, 073 and 002).
+CREATE TABLE Projekt_Kostenstellen (
+    [Art] varchar(1) NOT NULL,
+    [ProjektNr] varchar(10) NOT NULL,
+    [LfdNr] int NOT NULL,
+    [BuchungsDatum] datetime NULL, [DatumString] nvarchar(20) NULL, [KST] nvarchar(10) NULL, [KostenArt] smallint NULL,
+    [Einzelpreis] float NULL, [BruttoEinzelpreis] float NULL, [Bemerkung] ntext NULL, [BemerkungIntern] nvarchar(50) NULL,
+    [RessID] int NULL, [Menge] float NULL, [ArtikelIdent] int NULL,
+    PRIMARY KEY ([Art], [ProjektNr], [LfdNr]))
+GO
+-- Addresses (022, 089), articles (051) and resources/users (057, 049), from their TableAdapters.
+CREATE TABLE Adressen (
+    [Nummer] int NOT NULL PRIMARY KEY,
+    [SuchName] varchar(255),
+    [Name1] varchar(255),
+    [Name2] varchar(255),
+    [Straße] varchar(255),
+    [Land] varchar(255),
+    [PLZ] varchar(255),
+    [Ort] varchar(255),
+    [Telefon] varchar(255),
+    [Gruppe] tinyint,
+    [Anrede] varchar(255),
+    [zuHänden] varchar(255),
+    [Handy] varchar(255),
+    [UnterGruppe] smallint,
+    [Fax] varchar(255),
+    [eMail] varchar(255),
+    [Briefanrede] varchar(255),
+    [Bemerkung] ntext,
+    [SonderBemerkung] ntext,
+    [Anlagedatum] datetime,
+    [Markiert] bit,
+    [BankName] varchar(255),
+    [BLZ] int,
+    [BankKontoNummer] varchar(255),
+    [KontoInhaber] varchar(255),
+    [Bankeinzung] bit,
+    [Bonität] tinyint,
+    [Bearbeiter] varchar(255),
+    [Rabatt] float,
+    [Zahlungsfrist] smallint,
+    [Skontofrist] smallint,
+    [Skonto] float,
+    [Regie_Zahlungsfrist] smallint,
+    [Regie_Skontofrist] smallint,
+    [Regie_Skonto] float,
+    [Mahnen] bit,
+    [PreisGruppe] varchar(255),
+    [Stundenlohn] money,
+    [LohnkostenProStunde] money,
+    [VerrechnungssatzProStunde] money,
+    [FibuKontonummer] varchar(255),
+    [Währungskennzeichen] varchar(255),
+    [Rechnungskopien] smallint,
+    [Fahrtzone] int,
+    [GegenKonto] varchar(255),
+    [MwSt] smallint,
+    [MwStSatz] float,
+    [SchlussTextNummer] nvarchar(255),
+    [ProvisionsSatz] float,
+    [Breitengrad] int,
+    [Langengrad] int,
+    [VertretenDurch] nvarchar(255),
+    [Name3] nvarchar(255),
+    [Website] nvarchar(255),
+    [IBAN] nvarchar(255),
+    [BIC] nvarchar(255),
+    [UStIdNr] nvarchar(255),
+    [Mandatsnummer] nvarchar(255),
+    [MandatsDatum] datetime,
+    [Lastschriftsequenz] nvarchar(255),
+    [GläubigerIDLieferant] nvarchar(255),
+    [ZahlTextNummer] nvarchar(255),
+    [Meldung] nvarchar(255),
+    [ZahlzielZuMonatsende] bit,
+    [SkontozielZuMonatsende] bit,
+    [Regie_ZahlzielZuMonatsende] bit,
+    [Regie_SkontozielZuMonatsende] bit,
+    [VKKalkulationsFaktor] float,
+    [VKKalkulationsTyp] tinyint,
+    [BankeinzugNurWartungsrechnung] bit,
+    [BreitengradLangengradCheckSumme] int,
+    [Steuernummer] nvarchar(255),
+    [DSGVO_Vom] datetime,
+    [Terminart] int,
+    [ArbeitszeitArt] tinyint,
+    [Meldung2] nvarchar(255),
+    [RechnungsMail] nvarchar(255),
+    [UnsereAdressNr] nvarchar(255),
+    [ElektronRechArt] int)
+GO
+CREATE TABLE Artikel (
+    [Nummer] int IDENTITY(1,1) PRIMARY KEY,
+    [BestellNr] varchar(255),
+    [HKZ] varchar(255),
+    [ArtikelNummer] varchar(255),
+    [Text1] varchar(255),
+    [Text2] varchar(255),
+    [Text3] varchar(255),
+    [PreisPer] smallint,
+    [MengenEinheit] varchar(255),
+    [MatchCode] varchar(255),
+    [Brutto] float,
+    [Netto] float,
+    [Werks] float,
+    [LohnMinuten] float,
+    [EKMulti] float,
+    [VKMulti] float,
+    [Verarbeit1] varchar(255),
+    [Verarbeit2] varchar(255),
+    [RabattGr] varchar(255),
+    [HauptWarenGruppe] varchar(255),
+    [UnterWarenGruppe] varchar(255),
+    [EK] float,
+    [VKZuschlag] float,
+    [VKListe] float,
+    [EKFest] bit,
+    [VKListeFest] bit,
+    [VKZuschlagFest] bit,
+    [AnlageDatum] datetime,
+    [AenderungsDatum] datetime,
+    [PreisAenderungsDatum] datetime,
+    [BewegungsDatum] datetime,
+    [TextKz] smallint,
+    [LangTextSchluessel] varchar(255),
+    [AlternativeArtikelNr] varchar(255),
+    [KatalogSeite] varchar(255),
+    [CU] varchar(255),
+    [CU_Kz] smallint,
+    [CU_Gewicht] float,
+    [EuroArtikelNr] varchar(255),
+    [AnbindungsNr] varchar(255),
+    [KostenArt] smallint,
+    [VerpackungsMenge] smallint,
+    [RevKürzel] varchar(255),
+    [RevNummer] varchar(255),
+    [EigenerTextVorhanden] bit,
+    [Verkauft] float,
+    [SuchWortSatzNummer] int,
+    [DurchSchnittsPreis] float,
+    [Kennung] int,
+    [LetztEKDatum] datetime,
+    [Mwst] varchar(255),
+    [Bestellen_BeiHkz] varchar(255),
+    [LohnMinutenManuell] bit,
+    [LangTextDisabled] bit,
+    [LetzterEk] float,
+    [HerstellerNr] varchar(255),
+    [ZuschlGr] varchar(255),
+    [LangTextImmerDrucken] bit,
+    [WurdeVerkauft] bit,
+    [EigeneLohnminuten] float,
+    [LetzterBrutto] float,
+    [LetzterNetto] float,
+    [LetzterWerks] float,
+    [LetztePreispflege] datetime,
+    [LetzterEKMulti] float,
+    [Kostenstelle] varchar(255),
+    [RegieZuschlagsMultiFest] float,
+    [AuftragZuschlagsMultiFest] float,
+    [ArtikelMemo] ntext,
+    [Para35Anteil] float,
+    [Gelöscht] bit,
+    [LöschDatum] datetime,
+    [Gewicht] float,
+    [ZollNummer] varchar(255),
+    [eCIATss] varchar(255),
+    [PraefUrsprung] varchar(255),
+    [HandelUrsprung] varchar(255),
+    [HauptArtikel] bit,
+    [Notiz_anzeigen] bit)
+GO
+CREATE TABLE pm_Ressourcen (
+    [RessourceID] int NOT NULL PRIMARY KEY,
+    [Bezeichnung] nvarchar(255),
+    [Norm_Benutzung] float,
+    [Max_Benutzung] float,
+    [Rüstzeit] float,
+    [RessArt] int,
+    [AngestelltenNr] nvarchar(255),
+    [OrtID] int,
+    [IstGruppe] bit,
+    [PersonalNr] nvarchar(255),
+    [IstProgBenutzer] bit,
+    [LohnProStunde] float,
+    [TPanzeigen] bit,
+    [Farbe] varchar(255),
+    [SortID] smallint,
+    [Mandant] int,
+    [IstVerwaltung] bit,
+    [IstSupport] bit)
+GO
+-- KÜ_AddSatz (073): a new cost booking of a project; @LfdNr gives its running number.
+CREATE PROCEDURE [dbo].[KÜ_AddSatz] @Art varchar(1), @ProjektNr varchar(10), @LfdNr int OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT @LfdNr = ISNULL(MAX(LfdNr), 0) + 1 FROM Projekt_Kostenstellen WHERE Art = @Art AND ProjektNr = @ProjektNr
+    INSERT INTO Projekt_Kostenstellen (Art, ProjektNr, LfdNr, BuchungsDatum) VALUES (@Art, @ProjektNr, @LfdNr, GETDATE())
+END
+GO
+-- Rows of a fresh installation: the database version that MainFormProg.VersionChecken (094)
+-- compares with the program's, client 1, and user 1 (no password) with all rights.
+INSERT INTO Vorgaben (Feldname, Wert) VALUES (N'Version', N'2021,015')
+INSERT INTO Nummernkreise (Mandant, Bezeichnung) VALUES (1, N'Mandant 1')
+INSERT INTO pm_Ressourcen (RessourceID, Bezeichnung, IstGruppe, IstProgBenutzer, TPanzeigen, Mandant, IstVerwaltung, IstSupport)
+    VALUES (1, N'Administrator', 0, 1, 1, 1, 1, 0)
+DECLARE @Recht int = 1
+WHILE @Recht <= 200
+BEGIN
+    INSERT INTO ZugriffsRechte (Nummer, RechtID, Berechtigt) VALUES (1, @Recht, 1)
+    SET @Recht = @Recht + 1
+END
+GO
+
+-- T-SQL tables behind the typed DataSets of 057_QuateroBasisDataSets.
+
+-- Kleinteil_Checklisten (typed DataSet KT_Checklisten in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Kleinteil_Checklisten] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [Auswahl] BIT NOT NULL,
+    [AuftragNr] VARCHAR(10) NOT NULL,
+    [AnlageID] INT NOT NULL,
+    [ChecklistenID] INT NOT NULL,
+    [ChecklistenObjektID] INT NOT NULL,
+    CONSTRAINT [PK_Kleinteil_Checklisten] PRIMARY KEY ([ID])
+);
+GO
+
+-- ZF_Personal_SollArbeitszeiten (typed DataSet ZFPersonalSollArbeitszeit in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[ZF_Personal_SollArbeitszeiten] (
+    [AdrGruppe] SMALLINT NOT NULL,
+    [AdrNummer] INT NOT NULL,
+    [ModellID] INT NOT NULL,
+    [Jahr] SMALLINT NOT NULL,
+    [StundenProTag] FLOAT NULL,
+    [UrlaubÜbertrag] FLOAT NULL,
+    [UrlaubNeu] FLOAT NULL,
+    [uebertrag] FLOAT NULL,
+    [ÜStdÜbertrag] FLOAT NULL,
+    [MonatsSollAZ] FLOAT NULL,
+    [FeiertageBezahlen] BIT NOT NULL,
+    CONSTRAINT [PK_ZF_Personal_SollArbeitszeiten] PRIMARY KEY ([AdrGruppe], [AdrNummer], [ModellID], [Jahr])
+);
+GO
+
+-- ZeitErf_WochenModell (typed DataSet ZFWochenModelleTable in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[ZeitErf_WochenModell] (
+    [WochenModellID] INT IDENTITY(1,1) NOT NULL,
+    [WochenID] INT NULL,
+    [Wochentag] TINYINT NULL,
+    [KategorieID] TINYINT NULL,
+    [Pause] FLOAT NULL,
+    [ZeitenWerteID] INT NULL,
+    [Aktiviert] BIT NULL,
+    [Beginn] DATETIME NULL,
+    [Ende] DATETIME NULL,
+    CONSTRAINT [PK_ZeitErf_WochenModell] PRIMARY KEY ([WochenModellID])
+);
+GO
+
+-- Telefon (typed DataSet tblAdressenTelefon in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Telefon] (
+    [AdrNummer] INT NOT NULL,
+    [Bezeichnung] VARCHAR(MAX) NULL,
+    [Telefon] VARCHAR(MAX) NULL,
+    [AdrGruppe] TINYINT NOT NULL,
+    [ZeilenNr] SMALLINT NOT NULL,
+    [Typ] TINYINT NULL,
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    CONSTRAINT [PK_Telefon] PRIMARY KEY ([ID])
+);
+GO
+
+-- AdressenUserdef (typed DataSet tblAdressenUserdef in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[AdressenUserdef] (
+    [AdrGruppe] TINYINT NOT NULL,
+    [AdrNummer] INT NOT NULL,
+    [Userdef1] VARCHAR(MAX) NULL,
+    [Userdef2] VARCHAR(MAX) NULL,
+    [Userdef3] VARCHAR(MAX) NULL,
+    [Userdef4] VARCHAR(MAX) NULL,
+    [Userdef5] VARCHAR(MAX) NULL,
+    [Userdef6] VARCHAR(MAX) NULL,
+    [Userdef7] VARCHAR(MAX) NULL,
+    [Userdef8] VARCHAR(MAX) NULL,
+    [Userdef9] VARCHAR(MAX) NULL,
+    [Userdef10] VARCHAR(MAX) NULL,
+    [Userdef11] DATETIME NULL,
+    [Userdef12] DATETIME NULL,
+    CONSTRAINT [PK_AdressenUserdef] PRIMARY KEY ([AdrGruppe], [AdrNummer])
+);
+GO
+
+-- Artikel_Rohstoffe (typed DataSet tblArtikel_Rohstoffe in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Artikel_Rohstoffe] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [HKZ] NVARCHAR(4) NULL,
+    [Bestellnr] NVARCHAR(15) NULL,
+    [Merker] NVARCHAR(MAX) NULL,
+    [InterneID] INT NULL,
+    [VerarbeitungsKennzeichen] INT NULL,
+    [Gewicht] FLOAT NULL,
+    [PreisBasis] FLOAT NULL,
+    CONSTRAINT [PK_Artikel_Rohstoffe] PRIMARY KEY ([ID])
+);
+GO
+
+-- Auftrag_Debitoren_SplittNachkalk (typed DataSet tblAuftrag_Debitoren_SplittNachkalk in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Auftrag_Debitoren_SplittNachkalk] (
+    [SatzID] INT IDENTITY(1,1) NOT NULL,
+    [RechNr] VARCHAR(MAX) NULL,
+    [BruttoBetrag] FLOAT NULL,
+    [NettoBetrag] FLOAT NULL,
+    [Art] VARCHAR(1) NULL,
+    [ProjektNr] VARCHAR(10) NULL,
+    [LfdNr] INT NULL,
+    [gebucht] BIT NULL,
+    [Bemerkung] VARCHAR(MAX) NULL,
+    CONSTRAINT [PK_Auftrag_Debitoren_SplittNachkalk] PRIMARY KEY ([SatzID])
+);
+GO
+
+-- Auftrag_Kreditoren_KtoStammdaten (typed DataSet tblAuftrag_Kreditoren_KtoStammdaten in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Auftrag_Kreditoren_KtoStammdaten] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [Satzlänge] NVARCHAR(MAX) NULL,
+    [Satzart] NVARCHAR(MAX) NULL,
+    [Verfahren] NVARCHAR(MAX) NULL,
+    [BLZ] NVARCHAR(MAX) NULL,
+    [Bankfeld1] NVARCHAR(MAX) NULL,
+    [Kontoinhaber] NVARCHAR(MAX) NULL,
+    [Datum] NVARCHAR(MAX) NULL,
+    [Bankfeld2] NVARCHAR(MAX) NULL,
+    [Kontonummer] NVARCHAR(MAX) NOT NULL,
+    [Referenznr] NVARCHAR(MAX) NULL,
+    [Reserve] NVARCHAR(MAX) NULL,
+    [Währung] NVARCHAR(MAX) NULL,
+    [Kreditinstitut] NVARCHAR(MAX) NULL,
+    [Kontoname] NVARCHAR(MAX) NULL,
+    [Limit] FLOAT NULL,
+    [AktBuchungsMonat] DATETIME NULL,
+    [Dispo] FLOAT NULL,
+    [IstKassenkonto] BIT NULL,
+    [InKassenbuchAktiv] BIT NULL,
+    [StartbelegNr] INT NULL,
+    [FibuKontoNr] VARCHAR(MAX) NULL,
+    [IBAN] NVARCHAR(MAX) NULL,
+    [BIC] NVARCHAR(MAX) NULL,
+    [GläubigerID] NVARCHAR(MAX) NULL,
+    [GoBDKasse] BIT NULL,
+    CONSTRAINT [PK_Auftrag_Kreditoren_KtoStammdaten] PRIMARY KEY ([ID])
+);
+GO
+
+-- Auftrag_Kreditoren_SplittNachkalk (typed DataSet tblAuftrag_Kreditoren_SplittNachkalk in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Auftrag_Kreditoren_SplittNachkalk] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [RechNr] NVARCHAR(MAX) NULL,
+    [LiefNummer] INT NULL,
+    [ProjektNr] NVARCHAR(10) NULL,
+    [KST] NVARCHAR(MAX) NULL,
+    [Betrag] FLOAT NULL,
+    [Bemerkung] NVARCHAR(MAX) NULL,
+    [gebucht] BIT NULL,
+    [NettoBetrag] FLOAT NULL,
+    [KST_LfdNr] SMALLINT NULL,
+    [Art] NVARCHAR(1) NULL,
+    [Hauswährung] SMALLINT NULL,
+    [RechDatum] DATETIME NULL,
+    CONSTRAINT [PK_Auftrag_Kreditoren_SplittNachkalk] PRIMARY KEY ([ID])
+);
+GO
+
+-- Auftrag_Leiharbeiter (typed DataSet tblAuftrag_Leiharbeiter in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Auftrag_Leiharbeiter] (
+    [AuftragNr] VARCHAR(10) NOT NULL,
+    [LfdNr] TINYINT NOT NULL,
+    [Bezeichnung] VARCHAR(50) NULL,
+    [Stunden] FLOAT NULL,
+    [KostenProStd] FLOAT NULL,
+    CONSTRAINT [PK_Auftrag_Leiharbeiter] PRIMARY KEY ([AuftragNr], [LfdNr])
+);
+GO
+
+-- Auftrag_MinutenPreise (typed DataSet tblAuftrag_Minutenpreise in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Auftrag_MinutenPreise] (
+    [LfdNr] INT IDENTITY(1,1) NOT NULL,
+    [MonteuereAnzahl1] INT NULL,
+    [MonteuereAnzahl2] INT NULL,
+    [MonteuereAnzahl3] INT NULL,
+    [MonteuereAnzahl4] INT NULL,
+    [MonteuereAnzahl5] INT NULL,
+    [StundenLohn1] FLOAT NULL,
+    [StundenLohn2] FLOAT NULL,
+    [StundenLohn3] FLOAT NULL,
+    [StundenLohn4] FLOAT NULL,
+    [StundenLohn5] FLOAT NULL,
+    [DurchschnittDaten] FLOAT NULL,
+    [LohngebundeneKosten] FLOAT NULL,
+    [Gemeinkosten] FLOAT NULL,
+    [AuslösetageProWoche] FLOAT NULL,
+    [AuslösungProTag] FLOAT NULL,
+    [ArbeitsstdProWoche] FLOAT NULL,
+    [FahrStdProWoche] FLOAT NULL,
+    [Sonderkosten] FLOAT NULL,
+    [GruppenMinuten] BIT NULL,
+    [MontageProMinuteDaten] FLOAT NULL,
+    [Bemerkung] VARCHAR(50) NULL,
+    CONSTRAINT [PK_Auftrag_MinutenPreise] PRIMARY KEY ([LfdNr])
+);
+GO
+
+-- DebiVerw_Buchungen (typed DataSet tblDebiVerw_Buchungen in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[DebiVerw_Buchungen] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [KdNr] INT NOT NULL,
+    [VorgNr] NVARCHAR(10) NOT NULL,
+    [RechNr] NVARCHAR(10) NOT NULL,
+    [Datum] DATETIME NOT NULL,
+    [Betrag] DECIMAL(18, 2) NOT NULL,
+    [KontoFiBu] NVARCHAR(MAX) NOT NULL,
+    [KontoEvrovan] NVARCHAR(MAX) NOT NULL,
+    [Bemerkung] NVARCHAR(MAX) NULL,
+    [OPBerechnung] BIT NOT NULL,
+    [FiBuGebucht] BIT NOT NULL,
+    [KST] NVARCHAR(MAX) NULL,
+    CONSTRAINT [PK_DebiVerw_Buchungen] PRIMARY KEY ([ID])
+);
+GO
+
+-- Druck_Formulartypen (typed DataSet tblDruck_Formulartypen in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Druck_Formulartypen] (
+    [FormTypID] INT NOT NULL,
+    [Bezeichnung] VARCHAR(MAX) NULL,
+    [Beschreibung] TEXT NULL,
+    [MailButtonAnzeigen] BIT NOT NULL,
+    [Flags] INT NOT NULL,
+    CONSTRAINT [PK_Druck_Formulartypen] PRIMARY KEY ([FormTypID])
+);
+GO
+
+-- Heizungslabel_Details (typed DataSet tblHeizungslabel_Details in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Heizungslabel_Details] (
+    [HeizungslabelID] INT NOT NULL,
+    [Richtung] VARCHAR(1) NOT NULL,
+    [LfdNrInHeizungslabel] INT NOT NULL,
+    [SortID] VARCHAR(MAX) NOT NULL,
+    [HStufe] SMALLINT NULL,
+    [FormatID] SMALLINT NOT NULL,
+    [PosReferenznummer] VARCHAR(MAX) NOT NULL,
+    [UnterPosReferenznummer] VARCHAR(MAX) NOT NULL,
+    [HKZ] VARCHAR(MAX) NULL,
+    [BestellNummer] VARCHAR(MAX) NULL,
+    [OZ] VARCHAR(MAX) NULL,
+    [Einheit] VARCHAR(MAX) NULL,
+    [AnzeigeMenge] FLOAT NULL,
+    [Menge] FLOAT NULL,
+    [Langtext] TEXT NULL,
+    [Kurztext] TEXT NULL,
+    [HaendlerPositionsNr] VARCHAR(MAX) NULL,
+    [HaendlerUnterPositionsNr] VARCHAR(MAX) NULL,
+    [Produkttyp] TINYINT NOT NULL,
+    [Status] TINYINT NOT NULL,
+    [LieferantenID] VARCHAR(MAX) NULL,
+    [GTIN] VARCHAR(MAX) NULL,
+    [Produktnummer] VARCHAR(MAX) NULL,
+    [Fehlercode] INT NULL,
+    [Fehlertext] TEXT NULL,
+    [waehlbar] BIT NOT NULL,
+    [gewaehlt] BIT NOT NULL,
+    [IsPaketAnfang] BIT NOT NULL,
+    [IsPaketEnde] BIT NOT NULL,
+    [IsPaketPos] BIT NOT NULL,
+    CONSTRAINT [PK_Heizungslabel_Details] PRIMARY KEY ([HeizungslabelID], [Richtung], [LfdNrInHeizungslabel])
+);
+GO
+
+-- Heizungslabel_Kopf (typed DataSet tblHeizungslabel_Kopf in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Heizungslabel_Kopf] (
+    [HeizungslabelID] INT IDENTITY(1,1) NOT NULL,
+    [ProgID] VARCHAR(MAX) NOT NULL,
+    [SessionID] VARCHAR(50) NULL,
+    [Herkunft] VARCHAR(1) NOT NULL,
+    [VorgangNr] VARCHAR(10) NOT NULL,
+    [VorgangStatus] INT NOT NULL,
+    [Sonstkey] VARCHAR(20) NULL,
+    [Anlagenfunktion] TINYINT NOT NULL,
+    [Anlagentyp] TINYINT NOT NULL,
+    [Lastprofil] TINYINT NOT NULL,
+    [Einbausituation] TINYINT NOT NULL,
+    [Solarverwendung] TINYINT NOT NULL,
+    [LieferantVerbundanlage] VARCHAR(MAX) NULL,
+    [Gesendet] DATETIME NULL,
+    [Empfangen] DATETIME NULL,
+    [verarbeitet] BIT NOT NULL,
+    CONSTRAINT [PK_Heizungslabel_Kopf] PRIMARY KEY ([HeizungslabelID])
+);
+GO
+
+-- Kleinteil_OÜ_Link (typed DataSet tblKleinteil_OÜ_Link in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Kleinteil_OÜ_Link] (
+    [Art] VARCHAR(1) NOT NULL,
+    [ProjektNr] VARCHAR(10) NOT NULL,
+    [LfdNr] INT NOT NULL,
+    [RegieNummer] VARCHAR(10) NOT NULL,
+    CONSTRAINT [PK_Kleinteil_OÜ_Link] PRIMARY KEY ([Art], [ProjektNr], [LfdNr], [RegieNummer])
+);
+GO
+
+-- Lager (typed DataSet tblLager in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Lager] (
+    [Nummer] INT NOT NULL,
+    [Bezeichnung] VARCHAR(MAX) NULL,
+    [FilialVerkehrsNr] VARCHAR(MAX) NULL,
+    [Wert] FLOAT NULL,
+    [Handelsspanne] FLOAT NULL,
+    [Effizienz] FLOAT NULL,
+    CONSTRAINT [PK_Lager] PRIMARY KEY ([Nummer])
+);
+GO
+
+-- Laum_Adresse (typed DataSet tblLaum_Adresse in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Laum_Adresse] (
+    [KopfNummer] VARCHAR(10) NOT NULL,
+    [Kennung] VARCHAR(MAX) NULL,
+    [Name1] VARCHAR(MAX) NULL,
+    [Name2] VARCHAR(MAX) NULL,
+    [Name3] VARCHAR(MAX) NULL,
+    [Straße] VARCHAR(MAX) NULL,
+    [Land] VARCHAR(MAX) NULL,
+    [PLZ] VARCHAR(MAX) NULL,
+    [ORT] VARCHAR(MAX) NULL,
+    CONSTRAINT [PK_Laum_Adresse] PRIMARY KEY ([KopfNummer])
+);
+GO
+
+-- Laum_END (typed DataSet tblLaum_END in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Laum_END] (
+    [KopfNummer] VARCHAR(10) NOT NULL,
+    [Kennung] VARCHAR(MAX) NULL,
+    [Text_1] VARCHAR(MAX) NULL,
+    [Text_2] VARCHAR(MAX) NULL,
+    [Text_3] VARCHAR(MAX) NULL,
+    [Text_4] VARCHAR(MAX) NULL,
+    CONSTRAINT [PK_Laum_END] PRIMARY KEY ([KopfNummer])
+);
+GO
+
+-- Laum_Kopf (typed DataSet tblLaum_Kopf in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Laum_Kopf] (
+    [Nummer] VARCHAR(255) NOT NULL,
+    [Kennung] VARCHAR(MAX) NULL,
+    [KundenNrBeiGH] VARCHAR(MAX) NULL,
+    [LieferantNrDesGH] VARCHAR(MAX) NULL,
+    [AnfrageArt] VARCHAR(MAX) NULL,
+    [AnfrageNummer] VARCHAR(15) NULL,
+    [KundenAuftragsText] VARCHAR(MAX) NULL,
+    [VorgangsNrGH] VARCHAR(MAX) NULL,
+    [Lieferdatum] DATETIME NULL,
+    [WKZ] VARCHAR(MAX) NULL,
+    [Version] VARCHAR(MAX) NULL,
+    [Sachbearbeiter] VARCHAR(MAX) NULL,
+    [Status] VARCHAR(MAX) NULL,
+    [LetzteÄnderung] DATETIME NULL,
+    [AnfrageAn] VARCHAR(MAX) NULL,
+    [Dateiname] VARCHAR(MAX) NULL,
+    [Datei_Empfangen] VARCHAR(MAX) NULL,
+    [P_Bezeichnung] VARCHAR(MAX) NULL,
+    [P_SuchName] VARCHAR(MAX) NULL,
+    [P_Status] INT NULL,
+    [HKZ] VARCHAR(MAX) NULL,
+    CONSTRAINT [PK_Laum_Kopf] PRIMARY KEY ([Nummer])
+);
+GO
+
+-- Laum_Positionen (typed DataSet tblLaum_Positionen in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Laum_Positionen] (
+    [KopfNummer] VARCHAR(10) NOT NULL,
+    [PosNrHW] VARCHAR(255) NOT NULL,
+    [LaufendeNummer] INT NULL,
+    [Kennung] VARCHAR(MAX) NULL,
+    [PosNrGH] VARCHAR(MAX) NULL,
+    [Artikelnummer] VARCHAR(MAX) NULL,
+    [Menge] FLOAT NULL,
+    [Bez_1] VARCHAR(MAX) NULL,
+    [Bez_2] VARCHAR(MAX) NULL,
+    [Brutto] FLOAT NULL,
+    [PreisEinheit] VARCHAR(MAX) NULL,
+    [Netto] FLOAT NULL,
+    [Rabatt_1] FLOAT NULL,
+    [Rabatt_2] FLOAT NULL,
+    [LeistungsverzeichnisNr] VARCHAR(MAX) NULL,
+    [Menge_Empfangen] FLOAT NULL,
+    [EK_Empfangen] FLOAT NULL,
+    [HKZ] VARCHAR(MAX) NULL,
+    [Text_Empfangen] VARCHAR(MAX) NULL,
+    [Mengeneinheit] NVARCHAR(MAX) NULL,
+    CONSTRAINT [PK_Laum_Positionen] PRIMARY KEY ([KopfNummer], [PosNrHW])
+);
+GO
+
+-- Laum_Texte (typed DataSet tblLaum_Texte in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Laum_Texte] (
+    [KopfNummer] VARCHAR(10) NOT NULL,
+    [Kennung] VARCHAR(MAX) NULL,
+    [PosNrHW] VARCHAR(MAX) NULL,
+    [PosNrGH] VARCHAR(MAX) NULL,
+    [Text_1] VARCHAR(MAX) NULL,
+    [Text_2] VARCHAR(MAX) NULL,
+    [Text_3] VARCHAR(MAX) NULL,
+    [Text_4] VARCHAR(MAX) NULL,
+    [ID] INT NOT NULL,
+    CONSTRAINT [PK_Laum_Texte] PRIMARY KEY ([KopfNummer], [ID])
+);
+GO
+
+-- MobileGeräte (typed DataSet tblMobileGeräte in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[MobileGeräte] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [Nummer] INT NULL,
+    [Bezeichnung] NVARCHAR(MAX) NULL,
+    [MonteurNummer] INT NULL,
+    [GeräteID] NVARCHAR(MAX) NULL,
+    [Benutzer] NVARCHAR(MAX) NULL,
+    [Mwst] FLOAT NULL,
+    [PreiseAnzeigen] BIT NOT NULL,
+    [RechnungsAdresseAnzeigen] BIT NOT NULL,
+    [AdressenAbrufen] BIT NOT NULL,
+    [Hintergrund] NVARCHAR(MAX) NULL,
+    [ArtikelNummerDrucken] BIT NOT NULL,
+    [Zeitraster] INT NULL,
+    [TerminAendern] BIT NOT NULL,
+    [StatusTimerMinuten] INT NULL,
+    [GeraeteArt] INT NULL,
+    [Email] NVARCHAR(MAX) NULL,
+    [IDS_Benutzer] NVARCHAR(MAX) NULL,
+    [IDS_Passwort] NVARCHAR(MAX) NULL,
+    [MesswerteBearbeiten] BIT NOT NULL,
+    [AusstattungBearbeiten] BIT NOT NULL,
+    CONSTRAINT [PK_MobileGeräte] PRIMARY KEY ([ID])
+);
+GO
+
+-- PreisGruppen (typed DataSet tblPreisgruppen in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[PreisGruppen] (
+    [Nummer] VARCHAR(255) NOT NULL,
+    [Bezeichnung] VARCHAR(MAX) NULL,
+    [KalkulationsSpanne] FLOAT NULL,
+    [Tolleranz] FLOAT NULL,
+    [Rundung] SMALLINT NULL,
+    [AufVK] BIT NOT NULL,
+    [KalkulationsArt] SMALLINT NULL,
+    CONSTRAINT [PK_PreisGruppen] PRIMARY KEY ([Nummer])
+);
+GO
+
+-- Projekt_KST_AbRech_Link (typed DataSet tblProjekt_KST_AbRech_Link in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Projekt_KST_AbRech_Link] (
+    [Art] VARCHAR(1) NOT NULL,
+    [ProjektNr] VARCHAR(10) NOT NULL,
+    [LfdNr] INT NOT NULL,
+    [RechnungNr] VARCHAR(10) NOT NULL,
+    CONSTRAINT [PK_Projekt_KST_AbRech_Link] PRIMARY KEY ([Art], [ProjektNr], [LfdNr])
+);
+GO
+
+-- Projekt_KST_AdrVerknüpfung (typed DataSet tblProjekt_KST_AdrVerknüpfung in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Projekt_KST_AdrVerknüpfung] (
+    [Art] VARCHAR(1) NOT NULL,
+    [ProjektNr] VARCHAR(10) NOT NULL,
+    [LfdNr] INT NOT NULL,
+    [AdrGruppe] TINYINT NULL,
+    [AdrNummer] INT NULL,
+    CONSTRAINT [PK_Projekt_KST_AdrVerknüpfung] PRIMARY KEY ([Art], [ProjektNr], [LfdNr])
+);
+GO
+
+-- Projekt_KST_AusstattungVerknüpfung (typed DataSet tblProjekt_KST_AusstattungVerknüpfung in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Projekt_KST_AusstattungVerknüpfung] (
+    [Art] VARCHAR(1) NOT NULL,
+    [ProjektNr] VARCHAR(10) NOT NULL,
+    [LfdNr] INT NOT NULL,
+    [AdrGruppe] TINYINT NULL,
+    [AdrNummer] INT NULL,
+    [Ausstattung] INT NULL,
+    [SatzID] INT NULL,
+    CONSTRAINT [PK_Projekt_KST_AusstattungVerknüpfung] PRIMARY KEY ([Art], [ProjektNr], [LfdNr])
+);
+GO
+
+-- Projekt_Kostenstellen_Kopf (typed DataSet tblProjekt_Kostenstellen_Kopf in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Projekt_Kostenstellen_Kopf] (
+    [Art] VARCHAR(1) NOT NULL,
+    [ProjektNr] VARCHAR(10) NOT NULL,
+    [AdresseProBuchung] BIT NULL,
+    [LetztBearbeitung] DATETIME NULL,
+    [Abgeschlossen] BIT NULL,
+    [AnlageDatum] DATETIME NULL,
+    [Bemerkung] NTEXT NULL,
+    [AdrNrKunde] INT NULL,
+    [ProjektBezeichnung] NVARCHAR(MAX) NULL,
+    [Gewerk] NVARCHAR(MAX) NULL,
+    [Bauleiter] NVARCHAR(MAX) NULL,
+    [Sachbearbeiter] NVARCHAR(MAX) NULL,
+    [Verkäufer] NVARCHAR(MAX) NULL,
+    CONSTRAINT [PK_Projekt_Kostenstellen_Kopf] PRIMARY KEY ([Art], [ProjektNr])
+);
+GO
+
+-- System_LokaleSettings (typed DataSet tblSystem_LokaleSettings in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[System_LokaleSettings] (
+    [ProgID] VARCHAR(20) NOT NULL,
+    [Mandant] VARCHAR(50) NOT NULL,
+    [Section] VARCHAR(50) NOT NULL,
+    [Key] VARCHAR(50) NOT NULL,
+    [Wert] TEXT NULL,
+    CONSTRAINT [PK_System_LokaleSettings] PRIMARY KEY ([ProgID], [Mandant], [Section], [Key])
+);
+GO
+
+-- Texte_Platzhalter (typed DataSet tblTexte_Platzhalter in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Texte_Platzhalter] (
+    [Platzhalter] VARCHAR(255) NOT NULL,
+    [Beschreibung] VARCHAR(MAX) NULL,
+    [Format] VARCHAR(MAX) NULL,
+    [FeldKleinteile] VARCHAR(MAX) NULL,
+    [FeldAuftrag] VARCHAR(MAX) NULL,
+    [SystemFunktion] SMALLINT NULL,
+    CONSTRAINT [PK_Texte_Platzhalter] PRIMARY KEY ([Platzhalter])
+);
+GO
+
+-- VorSchlussText (typed DataSet tblVorSchlussText in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[VorSchlussText] (
+    [Nummer] CHAR(5) NOT NULL,
+    [Kennung] TINYINT NOT NULL,
+    [Bezeichnung] VARCHAR(MAX) NULL,
+    [Text] TEXT NULL,
+    CONSTRAINT [PK_VorSchlussText] PRIMARY KEY ([Nummer], [Kennung])
+);
+GO
+
+-- Vorgabe_MWSTSaetze (typed DataSet tblVorgabe_MWSTSaetze in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Vorgabe_MWSTSaetze] (
+    [ID] TINYINT NOT NULL,
+    [Bezeichnung] VARCHAR(MAX) NOT NULL,
+    [SatzDezimal] FLOAT NOT NULL,
+    [Kuerzel] VARCHAR(MAX) NOT NULL,
+    [Aktiv] BIT NOT NULL,
+    [GegenKonto] VARCHAR(MAX) NULL,
+    CONSTRAINT [PK_Vorgabe_MWSTSaetze] PRIMARY KEY ([ID])
+);
+GO
+
+-- Währungen (typed DataSet tblWährungen in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Währungen] (
+    [WKZID] TINYINT NOT NULL,
+    [WKZ] VARCHAR(255) NOT NULL,
+    [FaktorEUR] DECIMAL(18, 8) NULL,
+    [DINWKZ] VARCHAR(1024) NOT NULL,
+    CONSTRAINT [PK_Währungen] PRIMARY KEY ([WKZ])
+);
+GO
+
+-- Warenkorb_Adressen (typed DataSet tblWarenkorb_Adressen in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Warenkorb_Adressen] (
+    [WarenkorbID] INT NOT NULL,
+    [Richtung] VARCHAR(1) NOT NULL,
+    [Art] VARCHAR(255) NOT NULL,
+    [AdressNr] VARCHAR(MAX) NULL,
+    [Name1] VARCHAR(MAX) NULL,
+    [Name2] VARCHAR(MAX) NULL,
+    [Name3] VARCHAR(MAX) NULL,
+    [Name4] VARCHAR(MAX) NULL,
+    [Strasse] VARCHAR(MAX) NULL,
+    [PLZ] VARCHAR(MAX) NULL,
+    [Ort] VARCHAR(MAX) NULL,
+    [Land] VARCHAR(MAX) NULL,
+    [ILN] VARCHAR(MAX) NULL,
+    [Ansprechpartner] VARCHAR(MAX) NULL,
+    [Telefonnummer] VARCHAR(MAX) NULL,
+    [Fax] VARCHAR(MAX) NULL,
+    [eMail] VARCHAR(MAX) NULL,
+    CONSTRAINT [PK_Warenkorb_Adressen] PRIMARY KEY ([WarenkorbID], [Richtung], [Art])
+);
+GO
+
+-- Warenkorb_Details (typed DataSet tblWarenkorb_Details in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Warenkorb_Details] (
+    [WarenkorbID] INT NOT NULL,
+    [Richtung] VARCHAR(1) NOT NULL,
+    [LfdNrInWarenkorb] INT NOT NULL,
+    [SortID] VARCHAR(MAX) NOT NULL,
+    [HStufe] SMALLINT NULL,
+    [FormatID] SMALLINT NOT NULL,
+    [PosReferenznummer] VARCHAR(MAX) NOT NULL,
+    [UnterPosReferenznummer] VARCHAR(MAX) NOT NULL,
+    [HKZ] VARCHAR(MAX) NULL,
+    [BestellNummer] VARCHAR(MAX) NULL,
+    [OZ] VARCHAR(MAX) NULL,
+    [Eventual] BIT NOT NULL,
+    [Alternativ] BIT NOT NULL,
+    [Einheit] VARCHAR(MAX) NULL,
+    [AnzeigeMenge] FLOAT NULL,
+    [Menge] FLOAT NULL,
+    [Langtext] TEXT NULL,
+    [Kurztext] TEXT NULL,
+    [MWST] FLOAT NULL,
+    [HaendlerPositionsNr] VARCHAR(MAX) NULL,
+    [HaendlerUnterPositionsNr] VARCHAR(MAX) NULL,
+    [Hinweis] TEXT NULL,
+    [Fehlercode] INT NULL,
+    [Fehlertext] TEXT NULL,
+    [AngebotsPreis] FLOAT NULL,
+    [NettoPreis] FLOAT NULL,
+    [PreisBasis] FLOAT NULL,
+    [ProzentZuAbschlag] FLOAT NULL,
+    [waehlbar] BIT NOT NULL,
+    [gewaehlt] BIT NOT NULL,
+    [IsPaketAnfang] BIT NOT NULL,
+    [IsPaketEnde] BIT NOT NULL,
+    [IsPaketPos] BIT NOT NULL,
+    [PosLöschen] BIT NOT NULL,
+    [ArtikelPreispflege] BIT NOT NULL,
+    CONSTRAINT [PK_Warenkorb_Details] PRIMARY KEY ([WarenkorbID], [Richtung], [LfdNrInWarenkorb])
+);
+GO
+
+-- Warenkorb_Kopf (typed DataSet tblWarenkorb_Kopf in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Warenkorb_Kopf] (
+    [WarenkorbID] INT IDENTITY(1,1) NOT NULL,
+    [ProgID] VARCHAR(20) NOT NULL,
+    [SessionID] VARCHAR(50) NULL,
+    [Herkunft] VARCHAR(MAX) NOT NULL,
+    [VorgangNr] VARCHAR(MAX) NOT NULL,
+    [Sonstkey] VARCHAR(MAX) NULL,
+    [VorgangStatus] INT NOT NULL,
+    [Gesendet] DATETIME NULL,
+    [Empfangen] DATETIME NULL,
+    [verarbeitet] BIT NOT NULL,
+    [RueckgabeKennzeichen] VARCHAR(MAX) NULL,
+    [Angebotsnummer] VARCHAR(MAX) NULL,
+    [Bestellnummer] VARCHAR(MAX) NULL,
+    [Auftragsbestaetigungsnummer] VARCHAR(MAX) NULL,
+    [Lieferwoche] SMALLINT NULL,
+    [Lieferjahr] INT NULL,
+    [LieferDatum] DATETIME NULL,
+    [Versandart] VARCHAR(MAX) NULL,
+    [Zusatztext] VARCHAR(MAX) NULL,
+    [Kommission] VARCHAR(MAX) NULL,
+    [EmpfängerHKZ] VARCHAR(MAX) NULL,
+    [EmpfängerFirmenNr] INT NOT NULL,
+    [EmpfängerServerNr] INT NOT NULL,
+    CONSTRAINT [PK_Warenkorb_Kopf] PRIMARY KEY ([WarenkorbID])
+);
+GO
+
+-- Warenkorb_RohstoffAnteil (typed DataSet tblWarenkorb_RohstoffAnteil in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Warenkorb_RohstoffAnteil] (
+    [WarenkorbID] INT NOT NULL,
+    [Richtung] VARCHAR(1) NOT NULL,
+    [LfdNrInWarenkorb] INT NOT NULL,
+    [Rohstoff] VARCHAR(MAX) NULL,
+    [GewichtsanteilsWert] FLOAT NULL,
+    [GewichtsanteilsEinheit] VARCHAR(MAX) NULL,
+    [BasisWert] FLOAT NULL,
+    [BasisEinheit] VARCHAR(MAX) NULL,
+    [BasisDELNotierung] FLOAT NULL,
+    [AktuellDELNotierung] FLOAT NULL,
+    CONSTRAINT [PK_Warenkorb_RohstoffAnteil] PRIMARY KEY ([WarenkorbID], [Richtung], [LfdNrInWarenkorb])
+);
+GO
+
+-- Webservice_Geraete (typed DataSet tblWebservice_Geraete in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Webservice_Geraete] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [Nummer] INT NOT NULL,
+    [MonteurNummer] INT NULL,
+    [Bezeichnung] VARCHAR(30) NULL,
+    [Benutzer] VARCHAR(MAX) NULL,
+    [Passwort] VARCHAR(MAX) NULL,
+    [Kommentar] VARCHAR(MAX) NULL,
+    [VerarbArtenAufmassApp] INT NOT NULL,
+    [KontoGUID] VARCHAR(MAX) NULL,
+    [Version] DECIMAL(26, 6) NULL,
+    [DeviceGUID] VARCHAR(MAX) NULL,
+    [DeviceDescription] VARCHAR(MAX) NULL,
+    CONSTRAINT [PK_Webservice_Geraete] PRIMARY KEY ([ID])
+);
+GO
+
+-- Webservice_Nachrichten (typed DataSet tblWebservice_Nachrichten in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Webservice_Nachrichten] (
+    [ServerNr] TINYINT NOT NULL,
+    [NachrichtID] INT NOT NULL,
+    [NachrichtArt] INT NOT NULL,
+    [VerarbeitungsStatus] INT NOT NULL,
+    [EmpfangenAm] DATETIME NOT NULL,
+    [SenderID] INT NOT NULL,
+    [EmpfaengerID] INT NOT NULL,
+    [Daten] TEXT NULL,
+    [IsDatei] BIT NOT NULL,
+    [ParentNachrichtID] INT NOT NULL,
+    [GesendetAm] DATETIME NULL,
+    [GesendetVon] VARCHAR(50) NULL,
+    CONSTRAINT [PK_Webservice_Nachrichten] PRIMARY KEY ([ServerNr], [NachrichtID])
+);
+GO
+
+-- Webservice_Nachrichten_Log (typed DataSet tblWebservice_Nachrichten_Log in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[Webservice_Nachrichten_Log] (
+    [LogID] INT NOT NULL,
+    [ServerNr] TINYINT NOT NULL,
+    [NachrichtID] INT NOT NULL,
+    [VerarbeitungsArt] TINYINT NOT NULL,
+    [VerarbeitetAm] DATETIME NOT NULL,
+    [VerarbeitetVon] INT NOT NULL,
+    [VerarbeitetVonBez] VARCHAR(MAX) NOT NULL,
+    CONSTRAINT [PK_Webservice_Nachrichten_Log] PRIMARY KEY ([LogID], [ServerNr])
+);
+GO
+
+-- ÜberweisungsAusdrucke (typed DataSet tblÜberweisungsAusdrucke in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[ÜberweisungsAusdrucke] (
+    [FormId] INT NOT NULL,
+    [Beschreibung] VARCHAR(MAX) NOT NULL,
+    [EigeneBankVerb_Debi] BIT NULL,
+    [EigeneBankVerb_Kredi] BIT NULL,
+    [X_Überweisung] INT NULL,
+    [Y_Überweisung] INT NULL,
+    [KonfigDatei] VARCHAR(MAX) NOT NULL,
+    CONSTRAINT [PK_ÜberweisungsAusdrucke] PRIMARY KEY ([FormID])
+);
+GO
+
+-- pm_ProjektTeilaufgaben (typed DataSet tblpm_ProjektTeilaufgaben in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[pm_ProjektTeilaufgaben] (
+    [ProjektID] INT NOT NULL,
+    [LfdNr] INT NOT NULL,
+    [Beschreibung] TEXT NULL,
+    [MinAnfang] DATETIME NULL,
+    [MaxEnde] DATETIME NULL,
+    [Anfang] DATETIME NULL,
+    [Ende] DATETIME NULL,
+    [Anfahrt] FLOAT NULL,
+    [erledigt] FLOAT NULL,
+    [KundeNachricht] BIT NULL,
+    [Einheiten] FLOAT NULL,
+    [Ort] INT NULL,
+    [EinheitenBenötigt] FLOAT NULL,
+    [PlanungOrtID] INT NULL,
+    [ProjektDADID] INT NULL,
+    [LfdNrDADID] INT NULL,
+    [ProjektNr] VARCHAR(MAX) NULL,
+    [SerienID] SMALLINT NULL,
+    [Zeitstempel] ROWVERSION NOT NULL,
+    [OutlookID] NVARCHAR(MAX) NULL,
+    [Sachbearbeiter] NVARCHAR(MAX) NULL,
+    [Zuständiger] NVARCHAR(MAX) NULL,
+    CONSTRAINT [PK_pm_ProjektTeilaufgaben] PRIMARY KEY ([ProjektID], [LfdNr])
+);
+GO
+
+-- pm_RessourcenBelegung (typed DataSet tblpm_RessourcenBelegung in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[pm_RessourcenBelegung] (
+    [RessourceID] INT NOT NULL,
+    [ProjektID] INT NOT NULL,
+    [TeilaufgabeNr] INT NOT NULL,
+    [AbzugMöglich] BIT NULL,
+    [EinheitenBenötigt] FLOAT NULL,
+    [RessDADID] INT NULL,
+    [RegieGebucht_Nr] INT NULL,
+    [Objektüberwachung_LfdNr] SMALLINT NULL,
+    [EventID] NVARCHAR(MAX) NULL,
+    [Geändert] DATETIME NULL,
+    [GeändertGoogle] DATETIME NULL,
+    CONSTRAINT [PK_pm_RessourcenBelegung] PRIMARY KEY ([RessourceID], [ProjektID], [TeilaufgabeNr])
+);
+GO
+
+-- pm_Serientermine (typed DataSet tblpm_Serientermine in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[pm_Serientermine] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [vonUhrzeit] NVARCHAR(MAX) NULL,
+    [bisUhrzeit] NVARCHAR(MAX) NULL,
+    [Dauer] FLOAT NULL,
+    [Beginnt] NVARCHAR(MAX) NULL,
+    [Endet] NVARCHAR(MAX) NULL,
+    [Serientyp] SMALLINT NULL,
+    [Tage] INT NULL,
+    [Sonntag] BIT NULL,
+    [Montag] BIT NULL,
+    [Dienstag] BIT NULL,
+    [Mittwoch] BIT NULL,
+    [Donnerstag] BIT NULL,
+    [Freitag] BIT NULL,
+    [Samstag] BIT NULL,
+    [MonatTag] INT NULL,
+    [JahrTag] NVARCHAR(MAX) NULL,
+    [JahrMonat] NVARCHAR(MAX) NULL,
+    [TerminendeAnzahl] INT NULL,
+    [EndetArt] SMALLINT NULL,
+    [SerientagTyp] SMALLINT NULL,
+    [JedeAlleWochen] INT NULL,
+    [EndeÜberDauer] BIT NULL,
+    CONSTRAINT [PK_pm_Serientermine] PRIMARY KEY ([ID])
+);
+GO
+
+-- pm_TeilaufgabenMeldungen (typed DataSet tblpm_TeilaufgabenMeldungen in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[pm_TeilaufgabenMeldungen] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [ProjektID] INT NULL,
+    [LfdNr] INT NULL,
+    [Bezugspunkt] SMALLINT NULL,
+    [Zeitabstand] FLOAT NULL,
+    [Meldung] NTEXT NULL,
+    [MeldungZeigen] BIT NULL,
+    [UserID] INT NULL,
+    CONSTRAINT [PK_pm_TeilaufgabenMeldungen] PRIMARY KEY ([ID])
+);
+GO
+
+-- pm_Termin_Regie_Verknüpfung (typed DataSet tblpm_Termin_Regie_Verknüpfung in 057_QuateroBasisDataSets)
+CREATE TABLE [dbo].[pm_Termin_Regie_Verknüpfung] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [ProjektID] INT NULL,
+    [LfdNr] INT NULL,
+    [VorgangNr_Regie] VARCHAR(MAX) NULL,
+    CONSTRAINT [PK_pm_Termin_Regie_Verknüpfung] PRIMARY KEY ([ID])
+);
+GO
