@@ -34,6 +34,8 @@ CREATE TABLE Projekt_Kostenstellen (
     [BuchungsDatum] datetime NULL, [DatumString] nvarchar(20) NULL, [KST] nvarchar(10) NULL, [KostenArt] smallint NULL,
     [Einzelpreis] float NULL, [BruttoEinzelpreis] float NULL, [Bemerkung] ntext NULL, [BemerkungIntern] nvarchar(50) NULL,
     [RessID] int NULL, [Menge] float NULL, [ArtikelIdent] int NULL,
+    [Von] datetime NULL, [Bis] datetime NULL, [abgeschlossen] bit NULL, [geprüft] bit NULL,
+    [HKZ] nvarchar(50) NULL, [BestellNr] nvarchar(50) NULL,
     PRIMARY KEY ([Art], [ProjektNr], [LfdNr]))
 GO
 -- Addresses (022, 089), articles (051) and resources/users (057, 049), from their TableAdapters.
@@ -1059,4 +1061,237 @@ CREATE TABLE [dbo].[pm_Termin_Regie_Verknüpfung] (
     [VorgangNr_Regie] VARCHAR(MAX) NULL,
     CONSTRAINT [PK_pm_Termin_Regie_Verknüpfung] PRIMARY KEY ([ID])
 );
+GO
+
+-- T-SQL for 073_QuateroKostenueberwachungDatenzu: the table of its typed DataSet tblpm_Projekte, the tables only it
+-- reads and writes, and the stored procedures it calls. Columns from the TableAdapter, the link classes and the SQL in the code.
+
+-- pm_Projekte (typed DataSet tblpm_Projekte in 073_QuateroKostenueberwachungDatenzu)
+CREATE TABLE [dbo].[pm_Projekte] (
+    [ProjektID] INT IDENTITY(1,1) NOT NULL,
+    [Bezeichnung] NVARCHAR(MAX) NULL,
+    [Priorität] SMALLINT NULL,
+    [Status] SMALLINT NULL,
+    [Beginn] DATETIME NULL,
+    [SollEnde] DATETIME NULL,
+    [KundenNr] INT NULL,
+    [ComputeInfo] NVARCHAR(MAX) NULL,
+    [Farbe] NVARCHAR(MAX) NULL,
+    [OutlookKalenderOrdner] NVARCHAR(MAX) NULL,
+    [OutlookKalenderOrdner_StoreID] NVARCHAR(MAX) NULL,
+    CONSTRAINT [PK_pm_Projekte] PRIMARY KEY ([ProjektID])
+);
+GO
+-- ZF_OÜ_Link / ZF_Auslöse_OÜ_Link: time records (SatzID) linked to cost bookings (KÜ_ZeiterfassungLink,
+-- KÜ_ZeiterfassungAuslöseLink, DeleteZeiterfassungsBuchung)
+CREATE TABLE [dbo].[ZF_OÜ_Link] (
+    [Art] VARCHAR(1) NOT NULL,
+    [ProjektNr] VARCHAR(10) NOT NULL,
+    [LfdNr] INT NOT NULL,
+    [SatzID] INT NULL,
+    CONSTRAINT [PK_ZF_OÜ_Link] PRIMARY KEY ([Art], [ProjektNr], [LfdNr])
+);
+GO
+CREATE TABLE [dbo].[ZF_Auslöse_OÜ_Link] (
+    [Art] VARCHAR(1) NOT NULL,
+    [ProjektNr] VARCHAR(10) NOT NULL,
+    [LfdNr] INT NOT NULL,
+    [SatzID] INT NULL,
+    CONSTRAINT [PK_ZF_Auslöse_OÜ_Link] PRIMARY KEY ([Art], [ProjektNr], [LfdNr])
+);
+GO
+-- Preselection of the cost statistics per ProgID (KostenueberwachungDaten.KÜ_DatenVorselektieren)
+CREATE TABLE [dbo].[TMPKÜStatistikDaten_Detail] (
+    [ProgID] VARCHAR(50) NOT NULL,
+    [Art] VARCHAR(1) NOT NULL,
+    [ProjektNr] VARCHAR(10) NOT NULL,
+    [LfdNr] INT NOT NULL,
+    [Buchungsdatum] DATETIME NULL,
+    [KST] VARCHAR(10) NULL,
+    [KST_Bez] VARCHAR(50) NULL,
+    [Kostenart] INT NULL,
+    [Kostenart_Bez] VARCHAR(50) NULL,
+    [Einzelpreis] FLOAT NULL,
+    [Menge] FLOAT NULL,
+    [RessID] INT NULL,
+    [Bemerkung] TEXT NULL,
+    [BemerkungIntern] VARCHAR(MAX) NULL,
+    [ParentArt] VARCHAR(1) NULL,
+    [ParentProjektNr] VARCHAR(10) NULL,
+    [SortID] INT NULL
+);
+GO
+CREATE TABLE [dbo].[TMPKÜAuftragStatusWahl] (
+    [ProgID] VARCHAR(50) NOT NULL,
+    [AuftragStatus] INT NOT NULL,
+    CONSTRAINT [PK_TMPKÜAuftragStatusWahl] PRIMARY KEY ([ProgID], [AuftragStatus])
+);
+GO
+CREATE TABLE [dbo].[TMPKÜBearbeitungsStatusWahl] (
+    [ProgID] VARCHAR(50) NOT NULL,
+    [BearbeitungsStatus] INT NOT NULL,
+    CONSTRAINT [PK_TMPKÜBearbeitungsStatusWahl] PRIMARY KEY ([ProgID], [BearbeitungsStatus])
+);
+GO
+
+-- Auftrag_Debitoren_SplittNachkalk (typed DataSet in 057) also keeps the order number: KostenueberwachungDaten.GetDebitorBuchungen reads AufNr.
+ALTER TABLE [dbo].[Auftrag_Debitoren_SplittNachkalk] ADD [AufNr] VARCHAR(10) NULL;
+GO
+
+-- Stored procedures called by KostenüberwachungDatenzugriff and KostenüberwachungAufrufStoredProcs. They need the tables
+-- Projekt_Kostenstellen (with HKZ and BestellNr), Projekt_Kostenstellen_Kopf, Auftrag_Debitoren_SplittNachkalk,
+-- Auftrag_Kreditoren_SplittNachkalk, Kleinteil_OÜ_Link, Projekt_KST_AusstattungVerknüpfung (057) and Bestellwesen_OÜ_Link (102).
+-- KÜ_AddSatz (the next running number and its empty booking row) already stands in database/Quatero.sql.
+-- KÜ_SetBuchung fills a booking row, as KostenüberwachungDatenzugriff.AddSatz does (the net price in both price columns unless a gross one is given).
+CREATE PROCEDURE [dbo].[KÜ_SetBuchung] @ProjArt VARCHAR(1), @ProjNr VARCHAR(10), @LfdNr INT, @BuchungsDatum DATETIME, @Kostenart SMALLINT,
+    @Kostenstelle VARCHAR(10), @RessID INT, @NettoEinzelpreis FLOAT, @BruttoEinzelpreis FLOAT, @Menge FLOAT, @Bemerkung VARCHAR(MAX), @BemerkungIntern VARCHAR(MAX)
+AS
+BEGIN
+    SET NOCOUNT ON
+    UPDATE Projekt_Kostenstellen SET BuchungsDatum = @BuchungsDatum, DatumString = CONVERT(VARCHAR(10), @BuchungsDatum, 104), KST = @Kostenstelle,
+        Kostenart = @Kostenart, Einzelpreis = @NettoEinzelpreis, BruttoEinzelpreis = ISNULL(@BruttoEinzelpreis, @NettoEinzelpreis),
+        Bemerkung = @Bemerkung, BemerkungIntern = @BemerkungIntern, RessID = @RessID, Menge = @Menge
+    WHERE Art = @ProjArt AND ProjektNr = @ProjNr AND LfdNr = @LfdNr
+END
+GO
+CREATE PROCEDURE [dbo].[KÜ_AddBuchung] @ProjArt VARCHAR(1), @ProjNr VARCHAR(10), @BuchungsDatum DATETIME, @Kostenart SMALLINT, @Kostenstelle VARCHAR(10),
+    @RessID INT, @NettoEinzelpreis FLOAT, @Menge FLOAT, @Bemerkung VARCHAR(MAX), @BemerkungIntern VARCHAR(MAX), @LfdNr INT OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC KÜ_AddSatz @ProjArt, @ProjNr, @LfdNr OUTPUT
+    EXEC KÜ_SetBuchung @ProjArt, @ProjNr, @LfdNr, @BuchungsDatum, @Kostenart, @Kostenstelle, @RessID, @NettoEinzelpreis, NULL, @Menge, @Bemerkung, @BemerkungIntern
+END
+GO
+CREATE PROCEDURE [dbo].[KÜ_AddBuchungAusLager] @ProjArt VARCHAR(1), @ProjNr VARCHAR(10), @BuchungsDatum DATETIME, @Kostenart SMALLINT, @Kostenstelle VARCHAR(10),
+    @ArtikelID INT, @HKZ VARCHAR(4), @BestellNr VARCHAR(30), @NettoEinzelpreis FLOAT, @Menge FLOAT, @Bemerkung VARCHAR(MAX), @BemerkungIntern VARCHAR(MAX), @LfdNr INT OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC KÜ_AddBuchung @ProjArt, @ProjNr, @BuchungsDatum, @Kostenart, @Kostenstelle, NULL, @NettoEinzelpreis, @Menge, @Bemerkung, @BemerkungIntern, @LfdNr OUTPUT
+    UPDATE Projekt_Kostenstellen SET ArtikelIdent = @ArtikelID, HKZ = @HKZ, BestellNr = @BestellNr WHERE Art = @ProjArt AND ProjektNr = @ProjNr AND LfdNr = @LfdNr
+END
+GO
+CREATE PROCEDURE [dbo].[KÜ_CreateKostenüberwachung] @ProjArt VARCHAR(1), @ProjNr VARCHAR(10), @Bemerkung NVARCHAR(2000)
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF NOT EXISTS (SELECT ProjektNr FROM Projekt_Kostenstellen_Kopf WHERE Art = @ProjArt AND ProjektNr = @ProjNr)
+        INSERT INTO Projekt_Kostenstellen_Kopf (Art, ProjektNr, AnlageDatum, LetztBearbeitung, Abgeschlossen, Bemerkung)
+        VALUES (@ProjArt, @ProjNr, GETDATE(), GETDATE(), 0, @Bemerkung)
+END
+GO
+-- Bookings from other modules: the booking plus its row in the module's link table (columns as the KÜ_*Link classes write them).
+CREATE PROCEDURE [dbo].[KÜ_AddBuchungAusKreditoren] @ProjArt VARCHAR(1), @ProjNr VARCHAR(10), @BuchungsDatum DATETIME, @Kostenart SMALLINT, @Kostenstelle VARCHAR(10),
+    @NettoBetrag FLOAT, @BruttoBetrag FLOAT, @Bemerkung VARCHAR(MAX), @BemerkungIntern VARCHAR(MAX), @LieferantNr INT, @RechnungNr VARCHAR(20), @RechnungDatum DATETIME, @LfdNr INT OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC KÜ_AddSatz @ProjArt, @ProjNr, @LfdNr OUTPUT
+    EXEC KÜ_SetBuchung @ProjArt, @ProjNr, @LfdNr, @BuchungsDatum, @Kostenart, @Kostenstelle, NULL, @NettoBetrag, @BruttoBetrag, 1, @Bemerkung, @BemerkungIntern
+    INSERT INTO Auftrag_Kreditoren_SplittNachkalk (Art, ProjektNr, KST_LfdNr, LiefNummer, RechNr, RechDatum, Betrag, NettoBetrag, gebucht, KST, Bemerkung)
+    VALUES (@ProjArt, @ProjNr, @LfdNr, @LieferantNr, @RechnungNr, @RechnungDatum, @BruttoBetrag, @NettoBetrag, 1, @Kostenstelle, LEFT(@Bemerkung, 50))
+END
+GO
+CREATE PROCEDURE [dbo].[KÜ_AddBuchungAusDebitoren] @ProjArt VARCHAR(1), @ProjNr VARCHAR(10), @BuchungsDatum DATETIME, @Kostenstelle VARCHAR(10),
+    @NettoBetrag FLOAT, @BruttoBetrag FLOAT, @Bemerkung VARCHAR(MAX), @BemerkungIntern VARCHAR(MAX), @RechnungNr VARCHAR(10), @LfdNr INT OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC KÜ_AddSatz @ProjArt, @ProjNr, @LfdNr OUTPUT
+    EXEC KÜ_SetBuchung @ProjArt, @ProjNr, @LfdNr, @BuchungsDatum, 2, @Kostenstelle, NULL, @NettoBetrag, @BruttoBetrag, 1, @Bemerkung, @BemerkungIntern
+    INSERT INTO Auftrag_Debitoren_SplittNachkalk (Art, ProjektNr, LfdNr, AufNr, RechNr, BruttoBetrag, NettoBetrag, gebucht, Bemerkung)
+    VALUES (@ProjArt, @ProjNr, @LfdNr, @ProjNr, @RechnungNr, @BruttoBetrag, @NettoBetrag, 1, LEFT(@Bemerkung, 50))
+END
+GO
+-- A credit note reduces the payments: its (unsigned) amounts are booked negative.
+CREATE PROCEDURE [dbo].[KÜ_AddBuchungGutschriftAusDebitoren] @ProjArt VARCHAR(1), @ProjNr VARCHAR(10), @BuchungsDatum DATETIME, @Kostenstelle VARCHAR(10),
+    @NettoBetrag FLOAT, @BruttoBetrag FLOAT, @Bemerkung VARCHAR(MAX), @BemerkungIntern VARCHAR(MAX), @RechnungNr VARCHAR(10), @LfdNr INT OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Netto FLOAT = -@NettoBetrag, @Brutto FLOAT = -@BruttoBetrag
+    EXEC KÜ_AddBuchungAusDebitoren @ProjArt, @ProjNr, @BuchungsDatum, @Kostenstelle, @Netto, @Brutto, @Bemerkung, @BemerkungIntern, @RechnungNr, @LfdNr OUTPUT
+END
+GO
+CREATE PROCEDURE [dbo].[KÜ_DeleteBuchungAusDebitoren] @RechnungNr VARCHAR(10)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM Projekt_Kostenstellen WHERE EXISTS (SELECT RechNr FROM Auftrag_Debitoren_SplittNachkalk D WHERE D.RechNr = @RechnungNr
+        AND D.Art = Projekt_Kostenstellen.Art AND D.ProjektNr = Projekt_Kostenstellen.ProjektNr AND D.LfdNr = Projekt_Kostenstellen.LfdNr)
+    DELETE FROM Auftrag_Debitoren_SplittNachkalk WHERE RechNr = @RechnungNr
+END
+GO
+CREATE PROCEDURE [dbo].[KÜ_DeleteBuchungAusAuftrag] @ProjArt VARCHAR(1), @AuftragNr VARCHAR(10)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM Projekt_Kostenstellen WHERE EXISTS (SELECT RechNr FROM Auftrag_Debitoren_SplittNachkalk D WHERE D.AufNr = @AuftragNr AND D.Art = @ProjArt
+        AND D.Art = Projekt_Kostenstellen.Art AND D.ProjektNr = Projekt_Kostenstellen.ProjektNr AND D.LfdNr = Projekt_Kostenstellen.LfdNr)
+    DELETE FROM Auftrag_Debitoren_SplittNachkalk WHERE AufNr = @AuftragNr AND Art = @ProjArt
+END
+GO
+CREATE PROCEDURE [dbo].[KÜ_AddBuchungAusZeiterfassung] @ProjArt VARCHAR(1), @ProjNr VARCHAR(10), @BuchungsDatum DATETIME, @Kostenstelle VARCHAR(10),
+    @NettoEinzelpreis FLOAT, @BruttoEinzelpreis FLOAT, @Bemerkung VARCHAR(MAX), @BemerkungIntern VARCHAR(MAX), @ZF_SatzID INT, @LfdNr INT OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC KÜ_AddSatz @ProjArt, @ProjNr, @LfdNr OUTPUT
+    EXEC KÜ_SetBuchung @ProjArt, @ProjNr, @LfdNr, @BuchungsDatum, 0, @Kostenstelle, NULL, @NettoEinzelpreis, @BruttoEinzelpreis, 1, @Bemerkung, @BemerkungIntern
+    INSERT INTO ZF_OÜ_Link (Art, ProjektNr, LfdNr, SatzID) VALUES (@ProjArt, @ProjNr, @LfdNr, @ZF_SatzID)
+END
+GO
+-- Allowances (Urlaub, Krank, Feiertag) are booked as Sonderleistung.
+CREATE PROCEDURE [dbo].[KÜ_AddBuchungAuslöseAusZeiterfassung] @ProjArt VARCHAR(1), @ProjNr VARCHAR(10), @BuchungsDatum DATETIME, @Kostenstelle VARCHAR(10),
+    @NettoEinzelpreis FLOAT, @BruttoEinzelpreis FLOAT, @Bemerkung VARCHAR(MAX), @BemerkungIntern VARCHAR(MAX), @ZF_SatzID INT, @LfdNr INT OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC KÜ_AddSatz @ProjArt, @ProjNr, @LfdNr OUTPUT
+    EXEC KÜ_SetBuchung @ProjArt, @ProjNr, @LfdNr, @BuchungsDatum, 5, @Kostenstelle, NULL, @NettoEinzelpreis, @BruttoEinzelpreis, 1, @Bemerkung, @BemerkungIntern
+    INSERT INTO ZF_Auslöse_OÜ_Link (Art, ProjektNr, LfdNr, SatzID) VALUES (@ProjArt, @ProjNr, @LfdNr, @ZF_SatzID)
+END
+GO
+CREATE PROCEDURE [dbo].[KÜ_AddBuchungAusBestellwesen] @ProjArt VARCHAR(1), @ProjNr VARCHAR(10), @BuchungsDatum DATETIME, @Kostenart SMALLINT, @Kostenstelle VARCHAR(10),
+    @RessID INT, @NettoEinzelpreis FLOAT, @Menge FLOAT, @Bemerkung VARCHAR(MAX), @BemerkungIntern VARCHAR(MAX), @BestellwesenKopfNummer VARCHAR(10), @BestellwesenLfdNr INT, @LfdNr INT OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC KÜ_AddBuchung @ProjArt, @ProjNr, @BuchungsDatum, @Kostenart, @Kostenstelle, @RessID, @NettoEinzelpreis, @Menge, @Bemerkung, @BemerkungIntern, @LfdNr OUTPUT
+    INSERT INTO Bestellwesen_OÜ_Link (Art, ProjektNr, LfdNr, KopfNummer, LaufendeNummer) VALUES (@ProjArt, @ProjNr, @LfdNr, @BestellwesenKopfNummer, @BestellwesenLfdNr)
+END
+GO
+CREATE PROCEDURE [dbo].[KÜ_AddBuchungAusKleinteile] @ProjArt VARCHAR(1), @ProjNr VARCHAR(10), @BuchungsDatum DATETIME, @Kostenart SMALLINT, @Kostenstelle VARCHAR(10),
+    @RessID INT, @NettoEinzelpreis FLOAT, @Menge FLOAT, @Bemerkung VARCHAR(MAX), @BemerkungIntern VARCHAR(MAX), @VorgangNr VARCHAR(10), @LfdNr INT OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC KÜ_AddBuchung @ProjArt, @ProjNr, @BuchungsDatum, @Kostenart, @Kostenstelle, @RessID, @NettoEinzelpreis, @Menge, @Bemerkung, @BemerkungIntern, @LfdNr OUTPUT
+    INSERT INTO Kleinteil_OÜ_Link (Art, ProjektNr, LfdNr, RegieNummer) VALUES (@ProjArt, @ProjNr, @LfdNr, @VorgangNr)
+END
+GO
+-- Customer service books maintenance (Art 'W') under the equipment number; the link follows through KÜ_AddKundendienstLink.
+CREATE PROCEDURE [dbo].[KÜ_AddBuchungAusKundendienst] @ProjNr VARCHAR(10), @BuchungsDatum DATETIME, @Kostenart SMALLINT, @Kostenstelle VARCHAR(10),
+    @RessID INT, @NettoEinzelpreis FLOAT, @Menge FLOAT, @Bemerkung VARCHAR(MAX), @BemerkungIntern VARCHAR(MAX), @AdrGruppe TINYINT, @AdrNummer INT, @AusstattungNr INT, @LfdNr INT OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC KÜ_AddBuchung 'W', @ProjNr, @BuchungsDatum, @Kostenart, @Kostenstelle, @RessID, @NettoEinzelpreis, @Menge, @Bemerkung, @BemerkungIntern, @LfdNr OUTPUT
+END
+GO
+CREATE PROCEDURE [dbo].[KÜ_AddKundendienstLink] @AusstattungNr INT, @LfdNr INT, @AdrGruppe SMALLINT, @AdrNummer INT
+AS
+BEGIN
+    SET NOCOUNT ON
+    INSERT INTO Projekt_KST_AusstattungVerknüpfung (Art, ProjektNr, LfdNr, AdrGruppe, AdrNummer, Ausstattung)
+    VALUES ('W', CAST(@AusstattungNr AS VARCHAR(10)), @LfdNr, @AdrGruppe, @AdrNummer, @AusstattungNr)
+END
+GO
+CREATE PROCEDURE [dbo].[KÜ_AddKundendienstLink2] @AusstattungNr INT, @LfdNr INT
+AS
+BEGIN
+    SET NOCOUNT ON
+    INSERT INTO Projekt_KST_AusstattungVerknüpfung (Art, ProjektNr, LfdNr, Ausstattung) VALUES ('W', CAST(@AusstattungNr AS VARCHAR(10)), @LfdNr, @AusstattungNr)
+END
 GO
