@@ -169,8 +169,8 @@ Public Class EvrovanEingabeBox
             DialogResult = nDialogResult
         End Sub
 
-        Public Property ResultText As String Implements Quatero.Basis.Datentypen.IEvrovanEingabeBoxResult.ResultText
-        Public Property DialogResult As System.Windows.Forms.DialogResult Implements Quatero.Basis.Datentypen.IEvrovanEingabeBoxResult.DialogResult
+        Public Property ResultText As String Implements IEvrovanEingabeBoxResult.ResultText
+        Public Property DialogResult As System.Windows.Forms.DialogResult Implements IEvrovanEingabeBoxResult.DialogResult
 
     End Class
 

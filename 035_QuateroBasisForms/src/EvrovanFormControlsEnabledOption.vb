@@ -44,7 +44,7 @@ Public Class EvrovanFormControlsEnabledOption
     ''' <summary>
     ''' Hidden from designer code, so the list has to be filled at runtime.
     ''' </summary>
-    <DesignerSerializationVisibilityAttribute(ComponentModel.DesignerSerializationVisibility.Hidden)> _
+    <DesignerSerializationVisibilityAttribute(DesignerSerializationVisibility.Hidden)> _
     Public Property ControlsDoNotEnabledSetzen() As List(Of Control)
         Get
             Return Me.m_ControlsDoNotEnabledSetzen

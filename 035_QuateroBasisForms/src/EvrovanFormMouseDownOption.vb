@@ -177,7 +177,7 @@ Public Class EvrovanFormMouseDownOption
     ''' <summary>
     ''' Hidden from designer code; fill it at runtime, and never with Nothing.
     ''' </summary>
-    <DesignerSerializationVisibilityAttribute(ComponentModel.DesignerSerializationVisibility.Hidden)> _
+    <DesignerSerializationVisibilityAttribute(DesignerSerializationVisibility.Hidden)> _
     Public Property DoNotTriggerControls() As List(Of Control)
         Get
             Return Me.m_DoNotTriggerControls
@@ -187,7 +187,7 @@ Public Class EvrovanFormMouseDownOption
         End Set
     End Property
 
-    <DesignerSerializationVisibilityAttribute(ComponentModel.DesignerSerializationVisibility.Hidden)> _
+    <DesignerSerializationVisibilityAttribute(DesignerSerializationVisibility.Hidden)> _
     Public Property MouseDownEvent() As MouseEventHandler
         Get
             Return Me.m_MouseDownEvent

@@ -61,7 +61,7 @@ Partial Class EvrovanTextZoomBox
         Me.txtEingabetext.EvrovanDataBoundProzentBox = False
         Me.txtEingabetext.EvrovanFormatEnabled = False
         Me.txtEingabetext.EvrovanFormatString = "#,##0.00"
-        Me.txtEingabetext.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtEingabetext.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtEingabetext.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtEingabetext.EvrovanProzentAusgabeAktivieren = False
         Me.txtEingabetext.EvrovanProzentText = "0,00000"

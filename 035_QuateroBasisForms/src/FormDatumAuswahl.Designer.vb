@@ -36,7 +36,7 @@ Partial Class FormDatumAuswahl
         Me.btnOK.Location = New System.Drawing.Point(36, 238)
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(95, 23)
-        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Default
+        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOK.EvrovanClickOnEnter = False
         Me.btnOK.EvrovanImageKey = Nothing
         Me.btnOK.TabIndex = 2
@@ -49,7 +49,7 @@ Partial Class FormDatumAuswahl
         Me.btnAbbrechen.Location = New System.Drawing.Point(137, 238)
         Me.btnAbbrechen.Name = "btnAbbrechen"
         Me.btnAbbrechen.Size = New System.Drawing.Size(95, 23)
-        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Default
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAbbrechen.EvrovanClickOnEnter = False
         Me.btnAbbrechen.EvrovanImageKey = Nothing
         Me.btnAbbrechen.TabIndex = 3

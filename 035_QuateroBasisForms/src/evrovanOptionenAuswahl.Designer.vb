@@ -43,7 +43,7 @@ Partial Class evrovanOptionenAuswahl
         Me.cmdZurück.Location = New System.Drawing.Point(173, 87)
         Me.cmdZurück.Name = "cmdZurück"
         Me.cmdZurück.Size = New System.Drawing.Size(105, 32)
-        Me.cmdZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.cmdZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmdZurück.EvrovanClickOnEnter = False
         Me.cmdZurück.EvrovanImageKey = ""
         Me.cmdZurück.TabIndex = 2
@@ -58,7 +58,7 @@ Partial Class evrovanOptionenAuswahl
         Me.cmdOK.Location = New System.Drawing.Point(61, 87)
         Me.cmdOK.Name = "cmdOK"
         Me.cmdOK.Size = New System.Drawing.Size(105, 32)
-        Me.cmdOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.cmdOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmdOK.EvrovanClickOnEnter = False
         Me.cmdOK.EvrovanImageKey = "OK"
         Me.cmdOK.TabIndex = 3
