@@ -40,7 +40,7 @@ CREATE TABLE Projekt_Kostenstellen (
 GO
 -- Addresses (022, 089), articles (051) and resources/users (057, 049), from their TableAdapters.
 CREATE TABLE Adressen (
-    [Nummer] int NOT NULL PRIMARY KEY,
+    [Nummer] int NOT NULL,
     [SuchName] varchar(255),
     [Name1] varchar(255),
     [Name2] varchar(255),
@@ -49,7 +49,7 @@ CREATE TABLE Adressen (
     [PLZ] varchar(255),
     [Ort] varchar(255),
     [Telefon] varchar(255),
-    [Gruppe] tinyint,
+    [Gruppe] tinyint NOT NULL,
     [Anrede] varchar(255),
     [zuHänden] varchar(255),
     [Handy] varchar(255),
@@ -118,7 +118,8 @@ CREATE TABLE Adressen (
     [Meldung2] nvarchar(255),
     [RechnungsMail] nvarchar(255),
     [UnsereAdressNr] nvarchar(255),
-    [ElektronRechArt] int)
+    [ElektronRechArt] int,
+    PRIMARY KEY ([Gruppe], [Nummer]))
 GO
 CREATE TABLE Artikel (
     [Nummer] int IDENTITY(1,1) PRIMARY KEY,
@@ -1293,5 +1294,226 @@ AS
 BEGIN
     SET NOCOUNT ON
     INSERT INTO Projekt_KST_AusstattungVerknüpfung (Art, ProjektNr, LfdNr, Ausstattung) VALUES ('W', CAST(@AusstattungNr AS VARCHAR(10)), @LfdNr, @AusstattungNr)
+END
+GO
+
+-- 033_QuateroAdressenAllgemein: addresses (Adresse, AdrConnect, AdresseUnterGruppe, AdressePLZ,
+-- AdrEingrenzFilterErweitert, BonitätPictureBox, AdressenOutlookKalender ...).
+ALTER TABLE Adressen ADD [ElektronRechLeitwegID] nvarchar(255) NULL
+GO
+-- Subgroups of the addresses; NeueAdrNummer: the last number given in the subgroup's own range.
+CREATE TABLE AdrGruppe (
+    [Nummer] smallint NOT NULL PRIMARY KEY,
+    [Gruppe] nvarchar(30) NULL,
+    [Aktiv] bit NULL DEFAULT (1),
+    [NeueAdrNummer] int NULL)
+GO
+CREATE TABLE Anreden (
+    [Anrede] nvarchar(30) NOT NULL PRIMARY KEY,
+    [Briefanrede] nvarchar(80) NULL)
+GO
+CREATE TABLE AdressenPLZ (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [PLZ] nvarchar(10) NULL, [Ort] nvarchar(50) NULL, [Vorwahl] nvarchar(10) NULL, [Eigen] bit NULL, [Version] float NULL)
+GO
+CREATE TABLE Bonitätsgruppen (
+    [Stufe] int NOT NULL PRIMARY KEY,
+    [Bezeichnung] nvarchar(50) NULL,
+    [Ampelfarbe] int NULL)
+GO
+-- Labels of the user-defined fields (AdressenUserdef.UserdefN) per address group.
+CREATE TABLE AdressenUserdefBezeichnung (
+    [Gruppe] tinyint NOT NULL, [Nummer] int NOT NULL, [Bezeichnung] nvarchar(50) NULL,
+    PRIMARY KEY ([Gruppe], [Nummer]))
+GO
+CREATE TABLE AdressenInteressenBezeichnungen (
+    [AdrGruppe] tinyint NOT NULL, [InteressenID] nvarchar(10) NOT NULL, [Bezeichnung] nvarchar(50) NULL,
+    PRIMARY KEY ([AdrGruppe], [InteressenID]))
+GO
+CREATE TABLE AdressenInteressen (
+    [AdrGruppe] tinyint NOT NULL, [AdrNr] int NOT NULL, [InteressenID] nvarchar(10) NOT NULL,
+    PRIMARY KEY ([AdrGruppe], [AdrNr], [InteressenID]))
+GO
+CREATE TABLE AdressenHyperlinks (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AdrGruppe] tinyint NOT NULL, [AdrNummer] int NOT NULL, [Hyperlink] nvarchar(500) NULL, [Bezeichnung] nvarchar(100) NULL)
+GO
+CREATE TABLE AdressenOutlookKalender (
+    [Nummer] int NOT NULL, [Gruppe] tinyint NOT NULL,
+    [OutlookKalenderOrdner] nvarchar(255) NULL, [OutlookKalenderOrdner_StoreID] nvarchar(max) NULL,
+    PRIMARY KEY ([Nummer], [Gruppe]))
+GO
+-- Addresses chosen for a Word serial letter, per computer (RechnerId); written out by AdrWordProvider.
+CREATE TABLE AdressenWord (
+    [RechnerId] nvarchar(128) NOT NULL, [Nummer] int NULL, [Anrede] nvarchar(30) NULL, [Name1] nvarchar(40) NULL,
+    [Name2] nvarchar(40) NULL, [Straße] nvarchar(40) NULL, [PLZ] nvarchar(6) NULL, [Ort] nvarchar(40) NULL, [Briefanrede] nvarchar(80) NULL)
+GO
+-- Saved extended search filters (AdrEingrenzFilterErweitert), per computer or Global.
+CREATE TABLE AdrSuchErweitertEingrenzungen (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Global] bit NULL, [RechnerId] nvarchar(128) NULL, [Bezeichnung] nvarchar(100) NULL, [Gruppe] tinyint NULL, [UnterGruppe] int NULL,
+    [UmsatzNettoVon] float NULL, [UmsatzNettoBis] float NULL, [UmsatzDatumText] nvarchar(50) NULL,
+    [UmsatzDatumVon] datetime NULL, [UmsatzDatumBis] datetime NULL, [UmsatzInclFremd] bit NULL,
+    [FilterFeldStr1] nvarchar(max) NULL, [FilterFeldStr2] nvarchar(max) NULL, [FilterFeldStr3] nvarchar(max) NULL,
+    [FilterFeldStr4] nvarchar(max) NULL, [FilterFeldStr5] nvarchar(max) NULL, [FilterFeldStr6] nvarchar(max) NULL,
+    [SortierOptionStr1] nvarchar(max) NULL, [SortierOptionStr2] nvarchar(max) NULL,
+    [FilterInteresseStr1] nvarchar(max) NULL, [FilterInteresseStr2] nvarchar(max) NULL,
+    [FilterInteresseStr3] nvarchar(max) NULL, [FilterInteresseStr4] nvarchar(max) NULL)
+GO
+-- Turnover per address and document (AdrConnect.AdrStatistikBuchen); VerrechnungMit_*: the
+-- address the document is charged to instead.
+CREATE TABLE Adressenstatistik (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AdrGruppe] tinyint NOT NULL, [AdrNummer] int NOT NULL,
+    [Datum] datetime NULL, [Quelle] int NULL, [VorgangsTyp] int NULL, [VorgangsNr] nvarchar(20) NULL, [RechnungsNr] nvarchar(20) NULL,
+    [Netto] float NULL, [Brutto] float NULL, [Bezeichnung] nvarchar(100) NULL,
+    [VerrechnungMit_AdrGruppe] tinyint NULL, [VerrechnungMit_AdrNummer] int NULL)
+GO
+-- Tables of other parts that 033 reads: customer service tree (KD_Baum), suppliers (Händler), documents.
+CREATE TABLE KD_Baum (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Typ] int NULL, [ObjektID] int NULL)
+GO
+CREATE TABLE Händler (
+    [Nummer] int NOT NULL PRIMARY KEY, [KundenNummer] int NULL, [NummerBeiLieferant] nvarchar(30) NULL)
+GO
+CREATE TABLE Dokumente (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [VorgangsNr] nvarchar(20) NULL, [Programmteil] int NULL, [Art] nvarchar(50) NULL, [Beschreibung] nvarchar(255) NULL,
+    [PfadMitDatei] nvarchar(500) NULL, [Hinzugefügt] datetime NULL)
+GO
+CREATE TABLE Dokumente_Adressen (
+    [DokumentID] int NOT NULL, [AdressGrp] tinyint NOT NULL, [AdressNr] int NOT NULL,
+    PRIMARY KEY ([DokumentID], [AdressGrp], [AdressNr]))
+GO
+-- Addresses with their user-defined fields: the fields the extended search filters on.
+CREATE VIEW AdrAuswahlView AS
+SELECT a.Gruppe, a.UnterGruppe, a.Nummer, a.SuchName, a.Anrede, a.Name1, a.Name2, a.Name3, a.[Straße], a.Land, a.PLZ, a.Ort,
+       a.Telefon, a.Fax, a.Handy, a.eMail, a.Bearbeiter, a.Anlagedatum, a.Bonität, a.Markiert,
+       u.Userdef1 AS UserDef1, u.Userdef2 AS UserDef2, u.Userdef3 AS UserDef3, u.Userdef4 AS UserDef4, u.Userdef5 AS UserDef5,
+       u.Userdef6 AS UserDef6, u.Userdef7 AS UserDef7, u.Userdef8 AS UserDef8, u.Userdef9 AS UserDef9, u.Userdef10 AS UserDef10,
+       u.Userdef11 AS UserDef11, u.Userdef12 AS UserDef12
+FROM Adressen a LEFT JOIN AdressenUserdef u ON u.AdrGruppe = a.Gruppe AND u.AdrNummer = a.Nummer
+GO
+-- Turnover of an address with what is still open of each invoice (DebiVerw_Buchungen, as
+-- DebitorBase.GetOPBetrag), the part of it that is due and the dunning level (as
+-- GetDebitorMahnstufe). IstEigen: the address is charged itself (no VerrechnungMit).
+CREATE VIEW AdressenStatistikView AS
+SELECT s.AdrGruppe, s.AdrNummer, s.Datum, s.Quelle, s.VorgangsTyp, s.VorgangsNr, s.RechnungsNr, s.Netto, s.Brutto, s.Bezeichnung,
+       CASE WHEN ISNULL(s.VerrechnungMit_AdrNummer, 0) = 0 THEN 1 ELSE 0 END AS IstEigen,
+       ISNULL((SELECT SUM(b.Betrag) FROM DebiVerw_Buchungen b WHERE b.RechNr = s.RechnungsNr AND b.OPBerechnung = 1), 0) * -1 AS Offen,
+       CASE WHEN EXISTS (SELECT r.RechNr FROM DebiVerw_Rechnungen r WHERE r.RechNr = s.RechnungsNr AND DATEADD(day, ISNULL(r.Zahlungsziel, 0), r.RechDatum) < GETDATE())
+            THEN ISNULL((SELECT SUM(b.Betrag) FROM DebiVerw_Buchungen b WHERE b.RechNr = s.RechnungsNr AND b.OPBerechnung = 1), 0) * -1 ELSE 0 END AS FälligBetrag,
+       (SELECT COUNT(*) FROM DebiVerw_Buchungen b WHERE b.RechNr = s.RechnungsNr AND b.KontoEvrovan = 'Mahngebühr' AND b.Betrag <= 0) AS Mahnstufe
+FROM Adressenstatistik s
+GO
+-- Adr_FreieNummerSuchen (AdrConnect.AdrFreieNummerSuchen): the first number from @SuchNummer on
+-- that no address of the group has.
+CREATE PROCEDURE [dbo].[Adr_FreieNummerSuchen] @SuchGruppe int, @SuchNummer int
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Nummer int = @SuchNummer
+    WHILE EXISTS (SELECT Nummer FROM Adressen WHERE Gruppe = @SuchGruppe AND Nummer = @Nummer)
+        SET @Nummer = @Nummer + 1
+    SELECT @Nummer AS Nummer
+END
+GO
+-- AdrLöschen (AdrConnect.AdrLöschen): an address with turnover or invoices stays (@ReturnCode 1
+-- and the reason); otherwise it is deleted with its own rows (@ReturnCode 0).
+CREATE PROCEDURE [dbo].[AdrLöschen] @Gruppe int, @Nummer int, @ReturnCode int OUTPUT, @ReturnText nvarchar(max) OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF EXISTS (SELECT ID FROM Adressenstatistik WHERE (AdrGruppe = @Gruppe AND AdrNummer = @Nummer) OR (VerrechnungMit_AdrGruppe = @Gruppe AND VerrechnungMit_AdrNummer = @Nummer))
+    BEGIN
+        SET @ReturnCode = 1
+        SET @ReturnText = N'Zu der Adresse sind Umsätze gebucht.'
+        RETURN
+    END
+    IF @Gruppe = 1 AND EXISTS (SELECT RechNr FROM DebiVerw_Rechnungen WHERE KdNr = @Nummer)
+    BEGIN
+        SET @ReturnCode = 2
+        SET @ReturnText = N'Zu der Adresse sind Rechnungen vorhanden.'
+        RETURN
+    END
+    DELETE FROM AdressenUserdef WHERE AdrGruppe = @Gruppe AND AdrNummer = @Nummer
+    DELETE FROM AdressenInteressen WHERE AdrGruppe = @Gruppe AND AdrNr = @Nummer
+    DELETE FROM AdressenHyperlinks WHERE AdrGruppe = @Gruppe AND AdrNummer = @Nummer
+    DELETE FROM AdressenOutlookKalender WHERE Gruppe = @Gruppe AND Nummer = @Nummer
+    DELETE FROM Adressen WHERE Gruppe = @Gruppe AND Nummer = @Nummer
+    SET @ReturnCode = 0
+    SET @ReturnText = N''
+END
+GO
+-- AdrSuche (AdrConnect.DatenSucheNeu): addresses of @Gruppe (and @UnterGruppe, -1 all) whose
+-- Nummer or SuchName (@SuchFelderOption 1: or Name1) is like each of the three terms (AdrConnect.SplittSuchbegriff;
+-- a leading "@" only marks terms typed with their own wildcards). With @ErweitertFilterAktiv the
+-- filter's SQL parts (AdrEingrenzFilterErweitert.GetSQL*) apply to MasterTable: AdrAuswahlView
+-- with the net turnover (SumUmsatzNetto) and the number of documents (AnzahlDebitoren) in the period.
+CREATE PROCEDURE [dbo].[AdrSuche] @Gruppe int, @SuchBegriff nvarchar(255), @SuchBegriff2 nvarchar(255), @SuchBegriff3 nvarchar(255), @UnterGruppe int,
+    @UmsatzNettoVon float = 0, @UmsatzNettoBis float = 0, @UmsatzDatumVon datetime = NULL, @UmsatzDatumBis datetime = NULL, @UmsatzInclFremd bit = 0,
+    @SQLFelder nvarchar(max) = N'', @SQLFelderSelect nvarchar(max) = N'', @SQLInteressen nvarchar(max) = N'', @SQLSortierung nvarchar(max) = N'',
+    @ErweitertFilterAktiv bit = 0, @SuchFelderOption int = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF LEFT(@SuchBegriff, 1) = N'@' SET @SuchBegriff = SUBSTRING(@SuchBegriff, 2, 255)
+    IF @UmsatzDatumVon IS NULL SET @UmsatzDatumVon = '19000101'
+    IF @UmsatzDatumBis IS NULL SET @UmsatzDatumBis = '29991231'
+    DECLARE @Felder nvarchar(max) = N'CAST(MasterTable.Nummer AS nvarchar(20)) LIKE @T OR ISNULL(MasterTable.SuchName, N'''') LIKE @T'
+    IF @SuchFelderOption = 1 SET @Felder = @Felder + N' OR ISNULL(MasterTable.Name1, N'''') LIKE @T'
+    DECLARE @sql nvarchar(max) = N'SELECT MasterTable.Gruppe, MasterTable.UnterGruppe, MasterTable.Nummer, MasterTable.SuchName, MasterTable.Name1, MasterTable.Name2, MasterTable.[Straße], MasterTable.PLZ, MasterTable.Ort, MasterTable.Telefon'
+    IF @ErweitertFilterAktiv = 1 SET @sql = @sql + ISNULL(@SQLFelderSelect, N'')
+    SET @sql = @sql + N' FROM (SELECT v.*, (SELECT SUM(s.Netto) FROM AdressenStatistikView s WHERE s.AdrGruppe = v.Gruppe AND s.AdrNummer = v.Nummer AND s.Datum >= @Von AND s.Datum <= @Bis AND (s.IstEigen = 1 OR @InclFremd = 1)) AS SumUmsatzNetto,'
+        + N' (SELECT COUNT(*) FROM AdressenStatistikView s WHERE s.AdrGruppe = v.Gruppe AND s.AdrNummer = v.Nummer AND s.Datum >= @Von AND s.Datum <= @Bis AND (s.IstEigen = 1 OR @InclFremd = 1)) AS AnzahlDebitoren'
+        + N' FROM AdrAuswahlView v) AS MasterTable WHERE MasterTable.Gruppe = @Gruppe AND (MasterTable.UnterGruppe = @UnterGruppe OR @UnterGruppe = -1)'
+        + N' AND (' + REPLACE(@Felder, N'@T', N'@S1') + N') AND (' + REPLACE(@Felder, N'@T', N'@S2') + N') AND (' + REPLACE(@Felder, N'@T', N'@S3') + N')'
+    IF @ErweitertFilterAktiv = 1
+    BEGIN
+        IF @UmsatzNettoVon <> 0 OR @UmsatzNettoBis <> 0 SET @sql = @sql + N' AND ISNULL(MasterTable.SumUmsatzNetto, 0) >= @NettoVon AND ISNULL(MasterTable.SumUmsatzNetto, 0) <= @NettoBis'
+        SET @sql = @sql + ISNULL(@SQLFelder, N'') + N' ' + ISNULL(@SQLInteressen, N'')
+    END
+    IF @ErweitertFilterAktiv = 1 AND ISNULL(@SQLSortierung, N'') <> N''
+        SET @sql = @sql + N' ' + @SQLSortierung
+    ELSE
+        SET @sql = @sql + N' ORDER BY MasterTable.Nummer'
+    EXEC sp_executesql @sql, N'@Gruppe int, @UnterGruppe int, @S1 nvarchar(255), @S2 nvarchar(255), @S3 nvarchar(255), @Von datetime, @Bis datetime, @InclFremd bit, @NettoVon float, @NettoBis float',
+        @Gruppe = @Gruppe, @UnterGruppe = @UnterGruppe, @S1 = @SuchBegriff, @S2 = @SuchBegriff2, @S3 = @SuchBegriff3,
+        @Von = @UmsatzDatumVon, @Bis = @UmsatzDatumBis, @InclFremd = @UmsatzInclFremd, @NettoVon = @UmsatzNettoVon, @NettoBis = @UmsatzNettoBis
+END
+GO
+
+-- 041_QuateroDebitorenAllgemein: invoices of the debtors (DebitorBase); their bookings stand in
+-- DebiVerw_Buchungen (057) and are read by DebitorBase/DebitorBuchungBase.
+CREATE TABLE DebiVerw_Rechnungen (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [RechNr] nvarchar(10) NOT NULL UNIQUE,
+    [KdNr] int NULL, [VorgNr] nvarchar(10) NULL, [RechDatum] datetime NULL, [Bankeinzug] bit NULL DEFAULT (0),
+    [RechnungVon] int NULL, [Skontoziel] smallint NULL DEFAULT (0), [Zahlungsziel] smallint NULL DEFAULT (0),
+    [Hauswährung] nvarchar(3) NULL DEFAULT ('EUR'), [Druckwährung] nvarchar(3) NULL DEFAULT ('EUR'), [Sachbearbeiter] nvarchar(30) NULL,
+    [FiBuGebucht] bit NULL DEFAULT (0), [Konto] nvarchar(12) NULL, [Kostenstelle] nvarchar(10) NULL, [UST] float NULL DEFAULT (0),
+    [ExtBemerkung] nvarchar(max) NULL, [Mahnen] bit NULL DEFAULT (1), [DruckBetrag] float NULL, [GoBDGesperrt] datetime NULL)
+GO
+CREATE TABLE DebiVerw_Sicherheiten (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [RechNr] nvarchar(10) NOT NULL, [BeginnDatum] datetime NULL, [EndeDatum] datetime NULL, [Betrag] float NULL)
+GO
+-- Credit notes (GsNr) booked against invoices (RechNr).
+CREATE TABLE DebiVerw_VerbuchteGutschriften (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [RechNr] nvarchar(10) NOT NULL, [GsNr] nvarchar(10) NOT NULL, [Betrag] float NULL, [Datum] datetime NULL)
+GO
+CREATE VIEW DebiVerwView AS
+SELECT r.RechNr, r.KdNr, r.VorgNr, r.RechDatum, r.RechnungVon, r.FiBuGebucht, r.Mahnen,
+       ISNULL((SELECT SUM(b.Betrag) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.OPBerechnung = 1), 0) * -1 AS OPBetrag
+FROM DebiVerw_Rechnungen r
+GO
+-- GetDebitoren_Faelligkeitsdatum (DebitorBase.GetFälligkeitsDatum): invoice date plus the payment
+-- term in days.
+CREATE PROCEDURE [dbo].[GetDebitoren_Faelligkeitsdatum] @RechNr nvarchar(10)
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT RechNr, DATEADD(day, ISNULL(Zahlungsziel, 0), RechDatum) AS [fällig am] FROM DebiVerw_Rechnungen WHERE RechNr = @RechNr
 END
 GO

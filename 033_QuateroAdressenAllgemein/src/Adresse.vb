@@ -12,6 +12,7 @@ Imports System.Web
 ''' Speichern writes them.
 ''' </summary>
 Public Class Adresse
+  Inherits AdrConnect
 
   ''' <summary>
   ''' Coordinates are stored as whole numbers in millionths of a degree. For example, 48.137154
@@ -559,7 +560,7 @@ Public Class Adresse
     sqlUp.AddFeldWithValue("Name1", UtilString.NZLeft(m_Name1, 40))
     sqlUp.AddFeldWithValue("Name2", UtilString.NZLeft(m_Name2, 40))
     sqlUp.AddFeldWithValue("Name3", UtilString.NZ(Name3))
-    sqlUp.AddFeldWithValue("Strasse", UtilString.NZLeft(m_Strasse, 40))
+    sqlUp.AddFeldWithValue("Straße", UtilString.NZLeft(m_Strasse, 40))
     sqlUp.AddFeldWithValue("Land", UtilString.NZLeft(m_Land, 3))
     sqlUp.AddFeldWithValue("PLZ", UtilString.NZLeft(m_PLZ, 6))
     sqlUp.AddFeldWithValue("Ort", UtilString.NZLeft(m_Ort, 40))

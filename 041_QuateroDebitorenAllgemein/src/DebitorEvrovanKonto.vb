@@ -19,4 +19,6 @@ Public Enum DebitorEvrovanKonto
     Wartung
     Sonderwartung
     Fremdleistung
+    Aufwendungsersatz
+    ZahlungAusfall
 End Enum

@@ -1,8 +1,7 @@
 Imports Microsoft.SqlServer.Server
 Imports System.Data.SqlClient
 Imports System.Data.SqlTypes
-Imports Belletra.Basis
-Imports Belletra.Basis.Variables
+Imports Quatero.Basis
 Imports System.ServiceModel.Description
 Imports System.Security.Cryptography.X509Certificates
 

@@ -1,6 +1,5 @@
-Imports Belletra.Basis.Variables
-Imports Belletra.Basis
-Imports Belletra.Basis.Vorgaben
+Imports Quatero.Basis
+Imports Quatero.Basis.Vorgaben
 
 ''' <summary>
 ''' Settings are read once by Reload in the constructor. The getters return these cached values, so
@@ -208,7 +207,7 @@ Public Class System_GlobaleVariablen
         ' The base class is built first with MyConn, and Reload then reads all values through it.
         MyBase.New(MyConn)
 
-        m_objRegistrierung = Belletra.Basis.Variables.GlobalVar.LiBraSRegistierung
+        m_objRegistrierung = Variables.GlobalVar.LiBraSRegistierung
 
         Reload()
     End Sub

@@ -1,4 +1,3 @@
-Imports Belletra.Basis.Variables
 Imports System.Xml.Serialization
 Imports System.IO
 

@@ -173,7 +173,7 @@ Public Class clsBaseLiBraSArtikel
     ''' </history>
     Public Sub WeitereISBNSpeichern(ByVal objCon As SqlConnection)
         ' When AuflagenEintragen is False, nothing is written.
-        If Not AuflagenEintragen Then Exit Sub
+        If Not get_AuflagenEintragen() Then Exit Sub
         Dim objAuftrag As New SqlCommand
         With objAuftrag
             .Connection = objCon
@@ -231,7 +231,7 @@ Public Class clsBaseLiBraSArtikel
                     Dim dblValue As Double = 0
                     dblValue = .VK * objDR("FaktorNachEuro")
                     'Mehrwertsteuer addieren.
-                    dblValue = dblValue * Belletra.Basis.Variables.GlobalVar.GetMWSTFaktor(.MWST, True)
+                    dblValue = dblValue * Variables.GlobalVar.GetMWSTFaktor(.MWST, True)
                     objDR = Nothing
                     objDS = Nothing
                     Return Math.Round(dblValue, 2)

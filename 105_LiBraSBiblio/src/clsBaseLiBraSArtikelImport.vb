@@ -252,7 +252,7 @@ Public MustInherit Class clsBaseLiBraSArtikelImport
                             With objCMD
                                 ' Updates go through a separate connection from GetSqlCon, not
                                 ' through the supplier database.
-                                .Connection = Belletra.Basis.Datenbank.SQLConnect.GetSqlCon()
+                                .Connection = Quatero.Basis.Datenbank.SqlConnect.GetSqlCon()
                                 .CommandType = CommandType.Text
                                 ' The decimal comma of a German number format is turned into a
                                 ' point for SQL, so 12,5 becomes 12.5.
@@ -307,7 +307,7 @@ Public MustInherit Class clsBaseLiBraSArtikelImport
     ''' <remarks></remarks>
     Public MustOverride Function EndISBNSearch(ByVal ISBN As String) As Boolean
     Public MustOverride Function getVerlagsname(ByVal ISBN As String, ByRef Verlagsname As String) As String
-    Friend MustOverride Sub GetVerlagsdaten(ByVal objAdr As clsLibraSBaseAdresse)
+    Friend MustOverride Sub GetVerlagsdaten(ByVal objAdr As clsBaseLiBraSAdresse)
     ''' <summary>
     ''' Öffnet eine Verbindung zur Datenbank
     ''' </summary>

@@ -3,9 +3,7 @@ Imports System.Data.SqlClient
 Imports System.Drawing
 Imports System.IO
 Imports System.Windows.Forms
-Imports Belletra.Basis
-Imports Belletra.Basis.Registry
-Imports Belletra.Basis.Logging
+Imports Quatero.Basis.Registry
 Imports Quatero.Basis
 Imports Quatero.Basis.Datenbank
 Imports Quatero.Basis.basImportVorgaben
@@ -72,7 +70,7 @@ Public Class clsCDBib
         Get
             ' Each read creates the connection on first use and reopens it if it is closed. Code
             ' may read objCon after a Close() without opening it first.
-            If _objCon Is Nothing Then _objCon = Belletra.Basis.Datenbank.SQLConnect.GetSqlCon
+            If _objCon Is Nothing Then _objCon = Quatero.Basis.Datenbank.SqlConnect.GetSqlCon
             If _objCon.State = ConnectionState.Closed Then _objCon.Open()
             Return _objCon
         End Get
@@ -886,7 +884,7 @@ Public Class clsCDBib
         If IsNothing(objVorgaben) Then objVorgaben = New clsVorgaben(objCon)
         If IsNothing(GlobalVar) Then GlobalVar = New System_GlobaleVariablen(objCon)
 
-        Belletra.Basis.Datenbank.SQLConnect.RunSql("DELETE FROM TMP_Artikel_SucheErgebnis WHERE TMP_Artikel_SucheErgebnis.ProgID='" & Replace(ProgID, "'", "''") & "'", True, True, 30)
+        Quatero.Basis.Datenbank.SqlConnect.RunSql("DELETE FROM TMP_Artikel_SucheErgebnis WHERE TMP_Artikel_SucheErgebnis.ProgID='" & Replace(ProgID, "'", "''") & "'")
 
         '###############################################################
         'neuer quick check:

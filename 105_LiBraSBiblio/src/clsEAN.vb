@@ -1,5 +1,5 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
 Imports System.Data.SqlClient
 ''' <summary>
 ''' Checks and converts EAN, ISBN and ISSN numbers. Overloads without a number argument work on the
@@ -52,7 +52,7 @@ Public Class clsEAN
             If b = 10 Then b = 0
             ' Only a 13-digit number can pass. SollCheck is set only on a mismatch, so callers
             ' clear it first.
-            If Len(NR) = 13 And b = Val(Right(NR, 1)) Then
+            If Len(NR) = 13 AndAlso Right(NR, 1) Like "#" AndAlso b = Val(Right(NR, 1)) Then
                 EAN_Ok = True
             Else
                 EAN_Ok = False

@@ -1,8 +1,8 @@
 Option Explicit On
 Imports System.ServiceModel
 Imports LiBraSBiblio.KNVWebserviceV2
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
 ''' <summary>
 ''' Imports title data from the book wholesaler's SOAP service into objCurArtikel, and sends
 ''' availability queries, orders and e-book orders. The session ID from the login is held in
@@ -46,9 +46,8 @@ Public Class clsKNVAPI
         ctl.ReaderQuotas.MaxStringContentLength = 10485760
         ctl.ReaderQuotas.MaxBytesPerRead = 4096
         ctl.ReaderQuotas.MaxNameTableCharCount = 16384
-        ' Transport mode needs an https address, which getEndpoint supplies. A plain http endpoint
-        ' would be rejected.
-        ctl.Security.Mode = BasicHttpSecurityMode.Transport
+        ' Transport mode needs an https address; an http address from the setting goes without.
+        ctl.Security.Mode = If(kNVwEB.Endpoint.Address.Uri.Scheme = Uri.UriSchemeHttps, BasicHttpSecurityMode.Transport, BasicHttpSecurityMode.None)
         ctl.CloseTimeout = New TimeSpan(0, 1, 0)
         ctl.OpenTimeout = New TimeSpan(0, 1, 0)
         ' Only the wait for the reply gets 10 minutes. Connecting, sending and closing are limited
@@ -71,7 +70,7 @@ Public Class clsKNVAPI
     End Function
     Private Function getEndpoint() As System.ServiceModel.EndpointAddress
         Dim sEndpointUrl As String
-        sEndpointUrl = "https://ws.pcbis.de/knv-2.0/services/KNVWebService.KNVSoap11EndPoint/"
+        sEndpointUrl = My.MySettings.Default.LiBraSBiblio_KNVWebService
 
         Dim eaReal As New EndpointAddress(sEndpointUrl)
         Return eaReal
@@ -277,6 +276,7 @@ Public Class clsKNVAPI
             Try
                 ReDim SuchTermFeld(0)
                 SuchTermFeld(0) = New QueryPartType
+                SuchTermFeld(0).SimpleTerm = New SimpleTermType
                 SuchTermFeld(0).SimpleTerm.Suchart = "RechtsUngenau"
                 If Not ISBN = "" Then
                     ' Here only a value of 10 characters after removing hyphens searches the ISBN
@@ -302,6 +302,7 @@ Public Class clsKNVAPI
                 End If
                 Datenbanken(0) = "KNV"
                 wscr.SessionID = objSession
+                wscr.Suchen = New QueryParamType
                 wscr.Suchen.Datenbank = Datenbanken
                 wscr.Suchen.Suche = SuchTermFeld
                 wscr.Suchen.Sortierung = Sortierliste
@@ -445,7 +446,7 @@ Public Class clsKNVAPI
         End Set
     End Property
 
-    Friend Overrides Sub GetVerlagsdaten(objAdr As clsLibraSBaseAdresse)
+    Friend Overrides Sub GetVerlagsdaten(objAdr As clsBaseLiBraSAdresse)
         objAdr = Nothing
     End Sub
 

@@ -19,7 +19,7 @@ Public Class clsUmbreitAPI
         Return True
     End Function
 
-    Friend Overrides Sub GetVerlagsdaten(ByVal objAdr As LiBraSBiblio.clsLibraSBaseAdresse)
+    Friend Overrides Sub GetVerlagsdaten(ByVal objAdr As clsBaseLiBraSAdresse)
 
     End Sub
 
@@ -317,7 +317,7 @@ weiter:
             Else
                 If Not sb.Contains("|") Then
                     If UCase(sb).Contains("DUMMY") Then
-                        Belletra.Basis.clsPushNotification.showPushInfo("Ebooks können nicht über den Testzugang bestellt werden", 10)
+                        clsPushNotification.showPushInfo("Ebooks können nicht über den Testzugang bestellt werden", 10)
                         sb = "ERROR"
                     Else
                         sb = "ERROR"
@@ -360,8 +360,8 @@ weiter:
         CloseDatabase()
         If Result <> "" Then
             If Result = "ERROR" Then
-                Belletra.Basis.Logging.Anlegen("Das Ebook (EAN: " & EAN & ") konnte nicht bestellt werden. Vorbereitung der Bestellung von Umbreit abgelehnt.", Belletra.Basis.Logging.LibrasModul.LibraS, Belletra.Basis.Logging.Wichtigkeit.Schwerwiegend, Belletra.Basis.Logging.LogEintragDebugLevel.Standard)
-                Belletra.Basis.clsPushNotification.showPushInfo("Das Ebook (EAN: " & EAN & ") konnte nicht bestellt werden. Vorbereitung der Bestellung von Umbreit abgelehnt.", 10)
+                Logging.Anlegen("Das Ebook (EAN: " & EAN & ") konnte nicht bestellt werden. Vorbereitung der Bestellung von Umbreit abgelehnt.", Logging.LibrasModul.LibraS, Logging.Wichtigkeit.Schwerwiegend, Logging.LogEintragDebugLevel.Standard)
+                clsPushNotification.showPushInfo("Das Ebook (EAN: " & EAN & ") konnte nicht bestellt werden. Vorbereitung der Bestellung von Umbreit abgelehnt.", 10)
                 Return "ERROR"
             Else
                 ' prepareEbook passes on only "", "ERROR" or text containing "|", so index 1
@@ -372,23 +372,23 @@ weiter:
                 Download = CommitEbook(strToken, strTitelID)
                 If Download <> "" Then
                     If Download = "ERROR" Then
-                        Belletra.Basis.Logging.Anlegen("Das Ebook (EAN: " & EAN & ") konnte nicht bestellt werden. Umbreit lieferte keinen Download-Link aus.", Belletra.Basis.Logging.LibrasModul.LibraS, Belletra.Basis.Logging.Wichtigkeit.Schwerwiegend, Belletra.Basis.Logging.LogEintragDebugLevel.Standard)
-                        Belletra.Basis.clsPushNotification.showPushInfo("Das Ebook (EAN: " & EAN & ") konnte nicht bestellt werden. Umbreit lieferte keinen Download-Link aus.", 10)
+                        Logging.Anlegen("Das Ebook (EAN: " & EAN & ") konnte nicht bestellt werden. Umbreit lieferte keinen Download-Link aus.", Logging.LibrasModul.LibraS, Logging.Wichtigkeit.Schwerwiegend, Logging.LogEintragDebugLevel.Standard)
+                        clsPushNotification.showPushInfo("Das Ebook (EAN: " & EAN & ") konnte nicht bestellt werden. Umbreit lieferte keinen Download-Link aus.", 10)
                         Return "ERROR"
                     Else
-                        Belletra.Basis.Logging.Anlegen("Das Ebook (EAN: " & EAN & ") wurde erfolgreich bestellt.", Belletra.Basis.Logging.LibrasModul.LibraS, Belletra.Basis.Logging.Wichtigkeit.Information, Belletra.Basis.Logging.LogEintragDebugLevel.Standard)
-                        Belletra.Basis.clsPushNotification.showPushInfo("Das Ebook wurde erfolgreich bestellt.", 10)
+                        Logging.Anlegen("Das Ebook (EAN: " & EAN & ") wurde erfolgreich bestellt.", Logging.LibrasModul.LibraS, Logging.Wichtigkeit.Information, Logging.LogEintragDebugLevel.Standard)
+                        clsPushNotification.showPushInfo("Das Ebook wurde erfolgreich bestellt.", 10)
                         Return Download
                     End If
                 Else
-                    Belletra.Basis.Logging.Anlegen("Das Ebook (EAN: " & EAN & ") konnte nicht bestellt werden. Umbreit lieferte keinen Download-Link aus.", Belletra.Basis.Logging.LibrasModul.LibraS, Belletra.Basis.Logging.Wichtigkeit.Schwerwiegend, Belletra.Basis.Logging.LogEintragDebugLevel.Standard)
-                    Belletra.Basis.clsPushNotification.showPushInfo("Das Ebook (EAN: " & EAN & ") konnte nicht bestellt werden. Umbreit lieferte keinen Download-Link aus.", 10)
+                    Logging.Anlegen("Das Ebook (EAN: " & EAN & ") konnte nicht bestellt werden. Umbreit lieferte keinen Download-Link aus.", Logging.LibrasModul.LibraS, Logging.Wichtigkeit.Schwerwiegend, Logging.LogEintragDebugLevel.Standard)
+                    clsPushNotification.showPushInfo("Das Ebook (EAN: " & EAN & ") konnte nicht bestellt werden. Umbreit lieferte keinen Download-Link aus.", 10)
                     Return "ERROR"
                 End If
             End If
         Else
-            Belletra.Basis.Logging.Anlegen("Das Ebook (EAN: " & EAN & ") konnte nicht bestellt werden. Vorbereitung der Bestellung von Umbreit abgelehnt.", Belletra.Basis.Logging.LibrasModul.LibraS, Belletra.Basis.Logging.Wichtigkeit.Schwerwiegend, Belletra.Basis.Logging.LogEintragDebugLevel.Standard)
-            Belletra.Basis.clsPushNotification.showPushInfo("Das Ebook (EAN: " & EAN & ") konnte nicht bestellt werden. Vorbereitung der Bestellung von Umbreit abgelehnt.", 10)
+            Logging.Anlegen("Das Ebook (EAN: " & EAN & ") konnte nicht bestellt werden. Vorbereitung der Bestellung von Umbreit abgelehnt.", Logging.LibrasModul.LibraS, Logging.Wichtigkeit.Schwerwiegend, Logging.LogEintragDebugLevel.Standard)
+            clsPushNotification.showPushInfo("Das Ebook (EAN: " & EAN & ") konnte nicht bestellt werden. Vorbereitung der Bestellung von Umbreit abgelehnt.", 10)
             Return "ERROR"
         End If
     End Function

@@ -925,7 +925,7 @@ Public Class clsVLBAPI
 
 
     End Function
-    Friend Overrides Sub GetVerlagsdaten(objAdr As clsLibraSBaseAdresse)
+    Friend Overrides Sub GetVerlagsdaten(objAdr As clsBaseLiBraSAdresse)
 
     End Sub
 

@@ -1,4 +1,4 @@
-Public Class clsVorgaben : Inherits Quatero.Datenbank.clsBaseSQLAssembly
+Public Class clsVorgaben : Inherits clsBaseSQLAssembly
     Private m_MWST_Voll As Double
     Private m_MWST_Halb As Double
     Private m_MWST_Ohne As Double
@@ -7,8 +7,8 @@ Public Class clsVorgaben : Inherits Quatero.Datenbank.clsBaseSQLAssembly
     ''' </summary>
     Private m_ISBN_mitStrichen As Boolean
     Public Overridable Overloads Sub Init()
-        m_MWST_Voll = Belletra.Basis.Variables.GlobalVar.Mwst_Voll
-        m_MWST_Halb = Belletra.Basis.Variables.GlobalVar.Mwst_Halb
+        m_MWST_Voll = Variables.GlobalVar.Mwst_Voll
+        m_MWST_Halb = Variables.GlobalVar.Mwst_Halb
         m_MWST_Ohne = 0
     End Sub
     Public Sub New(ByVal MyConn As System.Data.SqlClient.SqlConnection)

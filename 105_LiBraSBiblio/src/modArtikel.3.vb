@@ -1,8 +1,6 @@
 Imports Quatero.Basis
 Imports System.Data
 Imports System.Data.SqlClient
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis
 Imports Quatero.Basis.Datenbank
 
 Partial Public Module modArtikel
@@ -236,7 +234,7 @@ Partial Public Module modArtikel
                 If Not StringLeer(Artikel.Barsortiment) Then cSql = cSql & "Barsortiment='" & SqlText(Artikel.Barsortiment, cLenBarsortiment) & "',"
 
                 If Artikel.MWST = 1 Then
-                    If Belletra.Basis.Variables.GlobalVar.Artikel_MwstVoll_VKImmerBlockieren Then VerkaufspreisBlockieren = True
+                    If Variables.GlobalVar.Artikel_MwstVoll_VKImmerBlockieren Then VerkaufspreisBlockieren = True
                 End If
                 If rst2("VK") > 0 And (Not VerkaufspreisBlockieren) Then
                     If rst2("VK") <> Artikel.VK Then
@@ -251,7 +249,7 @@ Partial Public Module modArtikel
                         cSql = cSql & "MWST=1,"
                     End If
                 Else
-                    If (rst2("VK") = 0 And Artikel.MWST = 1) AndAlso Belletra.Basis.Variables.GlobalVar.Artikel_MwstVoll_VKImmerBlockieren Then
+                    If (rst2("VK") = 0 And Artikel.MWST = 1) AndAlso Variables.GlobalVar.Artikel_MwstVoll_VKImmerBlockieren Then
                         cSql = cSql & "VK=" & Replace(Str(Artikel.VKBerechnen(SQLConnect.GetSqlCon)), ",", ".") & ","
                     Else
                         cSql = cSql & "VK=ISNULL(VK,0),"

@@ -1,9 +1,8 @@
 Imports System.Data.SqlClient
 Imports System.Windows.Forms
 Imports Quatero.Basis
-Imports Belletra.Basis
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.Datenbank
 
 Partial Public Module modArtikel
     'Setzt in einer gefüllten BundleCollection die IdentNr der Bundleartikel
@@ -133,7 +132,7 @@ Partial Public Module modArtikel
 
             ' With bundle processing switched off, every stored bundle row of every article is
             ' removed, not just this article's.
-            SQLConnect.RunSql("TRUNCATE TABLE Artikel_Bundle", True, True, 30)
+            SQLConnect.RunSql("TRUNCATE TABLE Artikel_Bundle")
 
         End If
 

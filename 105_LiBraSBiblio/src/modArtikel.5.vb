@@ -1,5 +1,4 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.Utils
+Imports Quatero.Basis
 Imports System.Data.SqlClient
 Imports System.Data.OleDb
 Imports Quatero.Basis.Datenbank
@@ -13,7 +12,7 @@ Partial Public Module modArtikel
         Dim rst As DataSet
 
 
-        Com.Connection = Belletra.Basis.Datenbank.SQLConnect.GetSqlCon
+        Com.Connection = Quatero.Basis.Datenbank.SqlConnect.GetSqlCon
 
         GetWarengruppeLautSystematikMitIndex = ""
         If GlobalVar.KNO_Bratavan_WarenGruppen_3stellig_zugeordnet Then
@@ -72,14 +71,14 @@ Partial Public Module modArtikel
             Com.CommandText = "INSERT INTO TMP_Artikel_LetztImportierte_verarbeiten(ProgID,LfdNr,Artikelident,LieferantNr)" & _
                            " VALUES(@ProgID," & CStr(LfdNr) & "," & CStr(ArtikelIdent) & ",0)"
             Com.Parameters.AddWithValue("@ProgID", ProgID)
-            Com.Connection = Belletra.Basis.Datenbank.SQLConnect.GetSqlCon
+            Com.Connection = Quatero.Basis.Datenbank.SqlConnect.GetSqlCon
             Com.ExecuteNonQuery()
 
             ' The parameter @ProgID from the first insert is still in Com.Parameters and is reused
             ' here.
             Com.CommandText = "INSERT INTO TMP_Artikel_SucheErgebnis(ProgID,Artikelident)" & _
                            " VALUES(@ProgID," & CStr(ArtikelIdent) & ")"
-            Com.Connection = Belletra.Basis.Datenbank.SQLConnect.GetSqlCon
+            Com.Connection = Quatero.Basis.Datenbank.SqlConnect.GetSqlCon
             Com.ExecuteNonQuery()
 
             Com = Nothing
@@ -113,7 +112,7 @@ Partial Public Module modArtikel
             End If
             'Sind irgendwelche Infos für das Lieferantenregister vorbanden
             rs = OpenRecordset("SELECT * FROM [Artikel Einkauf] WHERE LieferantNr=" & LieferantNr & " AND Artikelident=" & ArtikelIdent)
-            Com.Connection = Belletra.Basis.Datenbank.SQLConnect.GetSqlCon
+            Com.Connection = Quatero.Basis.Datenbank.SqlConnect.GetSqlCon
 
             Com.CommandType = CommandType.Text
             Dim Hauptlieferant As Boolean

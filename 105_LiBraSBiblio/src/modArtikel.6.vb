@@ -1,4 +1,3 @@
-Imports Belletra.Basis
 Imports Quatero.Basis
 Imports Quatero.Datenbank
 Imports LiBraSBiblio.modKonstanten

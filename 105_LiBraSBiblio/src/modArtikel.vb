@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 Imports Quatero.Basis.Datenbank
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 Partial Public Module modArtikel
     Private _NurBildDownload As Boolean

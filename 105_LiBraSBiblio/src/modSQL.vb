@@ -1,7 +1,6 @@
 Imports System.Data.SqlClient
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Vorgaben
-Imports Belletra
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Vorgaben
 
 Module modSQL
 
