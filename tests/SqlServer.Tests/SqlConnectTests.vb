@@ -11,7 +11,7 @@ Public Class SqlConnectTests
 
     Private Shared Function NeueAdresse(name As String, ort As String) As Integer
         Dim cmd = SqlConnect.CreateSqlCommand()
-        cmd.CommandText = "INSERT INTO Adressen (Nummer, SuchName, Ort, Anlagedatum) VALUES (@Nr, @Name, @Ort, @Datum); SELECT @Nr"
+        cmd.CommandText = "INSERT INTO Adressen (Gruppe, Nummer, SuchName, Ort, Anlagedatum) VALUES (1, @Nr, @Name, @Ort, @Datum); SELECT @Nr"
         cmd.Parameters.AddWithValue("@Nr", CInt(SqlConnect.GetOneValue("SELECT ISNULL(MAX(Nummer), 0) + 1 FROM Adressen")))
         cmd.Parameters.AddWithValue("@Name", name)
         cmd.Parameters.AddWithValue("@Ort", ort)
