@@ -27,6 +27,13 @@ Public Class tpObjekttyp
 
     Public Const objTypProjekt As Integer = 5
 
+    ''' <summary>
+    ''' Types of the older planner data layer that are no bookable resource: None, no type (0), and
+    ''' StdMonteur, which this database has no row for (-1).
+    ''' </summary>
+    Public Const None As Integer = objTypAlle
+    Public Const StdMonteur As Integer = -1
+
     Public Sub New()
     End Sub
 

@@ -91,17 +91,17 @@ Public Class tpTermin
                 ' 1. Serientermin prüfen
                 If delTermin.SerienId > 0 Then
                     Dim dr As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Der Termin ist ein Serientermin!",
-                                                                 EvrovanMsgBoxStyle.YesNo + EvrovanMsgBoxStyle.Exclamation,
+                                                                 EvrovanMsgBoxStyle.ButtonYesNoCustum + EvrovanMsgBoxStyle.PictureExclamation,
                                                                  "Termin löschen", "Serie löschen",
                                                                  "TerminKalender", "SerieLöschen")
                     ' Yes leaves the flag True, which leads to TP_TerminLoeschen for this one
                     ' appointment. No sets it False, which leads to TP_SerienterminLoeschen with
                     ' the series id. Any other result aborts.
                     Select Case dr
-                        Case EvrovanMsgBoxResult.Yes
+                        Case EvrovanMsgBoxResult.EvrovanYes
                             ' -- Delete serie
                             selTerminSeriehauptsatz = True
-                        Case EvrovanMsgBoxResult.No
+                        Case EvrovanMsgBoxResult.EvrovanNo
                             ' -- Delete just termin, which is clicked
                             selTerminSeriehauptsatz = False
                         Case Else
@@ -115,16 +115,16 @@ Public Class tpTermin
                 '    den externen Termin rauskopieren, um andere Monteure nicht noch zu belästigen ;-)
                 If selTerminSeriehauptsatz AndAlso ExistsOtherRessources() Then
                     Dim dr As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Andere Monteure/Ressourcen sind an diesem Termin beteiligt!",
-                                                                 EvrovanMsgBoxStyle.YesNo,
+                                                                 EvrovanMsgBoxStyle.ButtonYesNoCustum,
                                                                  "Belegung löschen", "Termin löschen",
                                                                  "TerminKalender", "AndererMonteur")
                     ' Yes narrows the delete to this resource's booking. Cancel aborts. Any other
                     ' result keeps excRessId at -1.
                     Select Case dr
-                        Case EvrovanMsgBoxResult.Yes
+                        Case EvrovanMsgBoxResult.EvrovanYes
                             ' -- delete only this monteur and not the whole appointment 
                             excRessId = RessourceId
-                        Case EvrovanMsgBoxResult.Cancel
+                        Case EvrovanMsgBoxResult.EvrovanCancel
                             ' -- nothing
                             Return False
                     End Select
@@ -133,9 +133,9 @@ Public Class tpTermin
                     ' already asked.
                     If delTermin.SerienId <= 0 Then
                         If EvrovanMsgBox.Show("Ausgewählten Termin",
-                                           EvrovanMsgBoxStyle.YesNo + EvrovanMsgBoxStyle.DefaultButton2 + EvrovanMsgBoxStyle.Exclamation,
+                                           EvrovanMsgBoxStyle.ButtonYesNoCustum + EvrovanMsgBoxStyle.DefaultButtonNo + EvrovanMsgBoxStyle.PictureExclamation,
                                            "Löschen", "Nicht löschen",
-                                           "TerminKalender", "TerminLöschen") <> EvrovanMsgBoxResult.Yes Then
+                                           "TerminKalender", "TerminLöschen") <> EvrovanMsgBoxResult.EvrovanYes Then
                             Return False
                         End If
                     End If
@@ -151,10 +151,10 @@ Public Class tpTermin
 
                         If EvrovanMsgBox.Show("Für diesen Termin existiert ein Vorgang " & vgNr & "." & vbNewLine &
                                            "Soll der Vorgang gelöscht werden?",
-                                           EvrovanMsgBoxStyle.YesNo + EvrovanMsgBoxStyle.DefaultButton2 + EvrovanMsgBoxStyle.KeyStroke2,
+                                           EvrovanMsgBoxStyle.ButtonYesNoCustum + EvrovanMsgBoxStyle.DefaultButtonNo,
                                            "Vorgang löschen",
                                            "Vorgang nicht löschen",
-                                           "TerminLöschen", "VorgangLöschen", "Vorgang löschen") = EvrovanMsgBoxResult.Yes Then
+                                           "TerminLöschen", "VorgangLöschen", "Vorgang löschen") = EvrovanMsgBoxResult.EvrovanYes Then
                             ' --- Aufträge löschen:
                             If App.IsTest Then
                                 ' !! -- Im Testmodus:

@@ -17,7 +17,7 @@ Public Class tpTerminartOutlookKalender
     ''' <summary>
     ''' Loads the folder and store ID from pm_Projekte for ProjektID, which the constructor sets.
     ''' </summary>
-    Sub Nachlesen() Implements IOutlookConKalender.Nachlesen
+    Sub Nachlesen()
         Dim objCmd As SqlClient.SqlCommand = tpConnect.SqlConnector.CreateSqlCommand
         objCmd.CommandText = "SELECT OutlookKalenderOrdner, OutlookKalenderOrdner_StoreID FROM pm_Projekte WHERE ProjektID=@ProjektID"
         objCmd.Parameters.AddWithValue("@ProjektID", ProjektID)

@@ -5,9 +5,9 @@ Public Class clsBaseFormAusdrucke
     Implements Interfaces.IVariablenÜbergabe
     Implements Interfaces.IFelderÜbergabe
 
-    Public Property AktDatenquelle() As clsDruckvorlage Implements Interfaces.IVariablenÜbergabe.AktDatenquelle
+    Public Property AktDatenquelle() As clsDruckvorlage
 
-    Public Overridable Function IsDotNetFormVorlage(ByVal FormNummer As Integer) As Boolean Implements Interfaces.IVariablenÜbergabe.IsDotNetFormvorlage
+    Public Overridable Function IsDotNetFormVorlage(ByVal FormNummer As Integer) As Boolean
         Return (RegistrierteDruckvorlagen.GetDruckvorlage(FormNummer, 1) IsNot Nothing)
     End Function
 
@@ -926,11 +926,11 @@ Public Class clsBaseFormAusdrucke
     Public Sub SetHilfetext(ByVal Varname As String, ByVal Hilfetext As String) Implements Interfaces.IVariablenÜbergabe.SetHilfetext
         If objDAHilfetexte Is Nothing Then
             objDAHilfetexte = New tblDruck_Formulartypen_VarFields_HilfeTableAdapters.Druck_Formulartypen_VarFields_HilfeTableAdapter()
-            objDTHilfetexte = objDAHilfetexte.GetDataByFormTypID(AktDatenquelle.FormNummer)
+            objDTHilfetexte = objDAHilfetexte.GetDataByFormTypID(AktDruckvorlage.FormNummer)
         End If
-        Dim rsDaten As tblDruck_Formulartypen_VarFields_Hilfe.Druck_Formulartypen_VarFields_HilfeRow = objDTHilfetexte.FindByFormTypIDFeldName(AktDatenquelle.FormNummer, Varname)
+        Dim rsDaten As tblDruck_Formulartypen_VarFields_Hilfe.Druck_Formulartypen_VarFields_HilfeRow = objDTHilfetexte.FindByFormTypIDFeldName(AktDruckvorlage.FormNummer, Varname)
         If rsDaten Is Nothing Then
-            objDTHilfetexte.AddDruck_Formulartypen_VarFields_HilfeRow(AktDatenquelle.FormNummer, Varname, Hilfetext)
+            objDTHilfetexte.AddDruck_Formulartypen_VarFields_HilfeRow(AktDruckvorlage.FormNummer, Varname, Hilfetext)
             objDAHilfetexte.Update(objDTHilfetexte)
         Else
             If rsDaten.Beschreibung <> Hilfetext Then

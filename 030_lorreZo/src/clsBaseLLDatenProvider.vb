@@ -120,7 +120,7 @@ Public Class clsBaseLLDatenProvider
     End Sub
 
 
-    Public Property VorschauAnsichtOptionen As Interfaces.Datentypen.TypPreviewAnzeigeOptionen = TypPreviewAnzeigeOptionen.Alle
+    Public Property VorschauAnsichtOptionen As Interfaces.Datentypen.TypPreviewAnzeigeOptionen = TypPreviewAnzeigeOptionen.AlleMöglichkeiten
 
     
     ''' <summary>

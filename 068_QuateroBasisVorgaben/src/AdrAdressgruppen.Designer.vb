@@ -72,7 +72,7 @@ Partial Class AdrAdressgruppen
         Me.GridAdressgruppen.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn4)
         Me.GridAdressgruppen.EvrovanDGVEditColumns = Nothing
         Me.GridAdressgruppen.EvrovanDGVRegistryKey = "EvrovanForm_EvrovanGridAdrAdressgruppen"
-        Me.GridAdressgruppen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Simple
+        Me.GridAdressgruppen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.GridAdressgruppen.EvrovanDGVStyle = True
         Me.GridAdressgruppen.TabIndex = 1
         '

@@ -66,7 +66,7 @@ Partial Class AdrAnreden
         Me.GridAnrede.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn3)
         Me.GridAnrede.EvrovanDGVEditColumns = Nothing
         Me.GridAnrede.EvrovanDGVRegistryKey = "EvrovanForm_EvrovanGridAdrAnreden"
-        Me.GridAnrede.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.GridAnrede.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.GridAnrede.EvrovanDGVStyle = True
         Me.GridAnrede.TabIndex = 0
         '

@@ -66,7 +66,7 @@ Partial Class AdrExternerAufruf
         Me.btnPlatzhalter.Location = New System.Drawing.Point(399, 26)
         Me.btnPlatzhalter.Name = "btnPlatzhalter"
         Me.btnPlatzhalter.Size = New System.Drawing.Size(96, 23)
-        Me.btnPlatzhalter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.smNormal
+        Me.btnPlatzhalter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalter.EvrovanClickOnEnter = False
         Me.btnPlatzhalter.EvrovanImageKey = Nothing
         Me.btnPlatzhalter.TabIndex = 19
@@ -95,7 +95,7 @@ Partial Class AdrExternerAufruf
         Me.txtAnwendungspfad.EvrovanDataBoundProzentBox = False
         Me.txtAnwendungspfad.EvrovanFormatEnabled = False
         Me.txtAnwendungspfad.EvrovanFormatString = "#,##0.00"
-        Me.txtAnwendungspfad.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sftText
+        Me.txtAnwendungspfad.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtAnwendungspfad.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAnwendungspfad.EvrovanOnFocusTextSelected = False
         Me.txtAnwendungspfad.EvrovanProzentAusgabeAktivieren = False
@@ -154,7 +154,7 @@ Partial Class AdrExternerAufruf
         Me.txtBeschriftung.EvrovanDataBoundProzentBox = False
         Me.txtBeschriftung.EvrovanFormatEnabled = False
         Me.txtBeschriftung.EvrovanFormatString = "#,##0.00"
-        Me.txtBeschriftung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sftText
+        Me.txtBeschriftung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBeschriftung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBeschriftung.EvrovanOnFocusTextSelected = False
         Me.txtBeschriftung.EvrovanProzentAusgabeAktivieren = False

@@ -86,7 +86,7 @@ Partial Class AdrSelektionen
         Me.GridSelektion.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn2)
         Me.GridSelektion.EvrovanDGVEditColumns = Nothing
         Me.GridSelektion.EvrovanDGVRegistryKey = "EvrovanForm_GridSelektion"
-        Me.GridSelektion.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.All
+        Me.GridSelektion.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.GridSelektion.EvrovanDGVStyle = True
         Me.GridSelektion.TabIndex = 18
         '

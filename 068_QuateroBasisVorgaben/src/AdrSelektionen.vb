@@ -56,7 +56,7 @@ Public Class AdrSelektionen
         Dim RowCount As Integer = GridSelektion.RowCount
         ' Nur bis  12
         If RowCount >= 12 Then
-            EvrovanMsgBox.Show("Es sind nicht mehr als 12 Definitionen pro Gruppe möglich!", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Es sind nicht mehr als 12 Definitionen pro Gruppe möglich!", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         Else
             GridSelektion.DataSource.AddNew()

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrSerienbrief
-    Inherits Quatero.Basis.FormsCore.VorgabeForm
+    Inherits Quatero.Basis.Vorgaben.VorgabeForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -108,7 +108,7 @@ Partial Class AdrStandardwerte
         Me.txtVorgabeOrt.EvrovanDataBoundProzentBox = False
         Me.txtVorgabeOrt.EvrovanFormatEnabled = False
         Me.txtVorgabeOrt.EvrovanFormatString = "#,##0.00"
-        Me.txtVorgabeOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanString
+        Me.txtVorgabeOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtVorgabeOrt.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVorgabeOrt.EvrovanOnFocusTextSelected = False
         Me.txtVorgabeOrt.EvrovanProzentAusgabeAktivieren = False
@@ -130,7 +130,7 @@ Partial Class AdrStandardwerte
         Me.txtVorgabePLZ.EvrovanDataBoundProzentBox = False
         Me.txtVorgabePLZ.EvrovanFormatEnabled = False
         Me.txtVorgabePLZ.EvrovanFormatString = "#,##0.00"
-        Me.txtVorgabePLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanString
+        Me.txtVorgabePLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtVorgabePLZ.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVorgabePLZ.EvrovanOnFocusTextSelected = False
         Me.txtVorgabePLZ.EvrovanProzentAusgabeAktivieren = False
@@ -152,7 +152,7 @@ Partial Class AdrStandardwerte
         Me.txtVorgabeLand.EvrovanDataBoundProzentBox = False
         Me.txtVorgabeLand.EvrovanFormatEnabled = False
         Me.txtVorgabeLand.EvrovanFormatString = "#,##0.00"
-        Me.txtVorgabeLand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanString
+        Me.txtVorgabeLand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtVorgabeLand.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVorgabeLand.EvrovanOnFocusTextSelected = False
         Me.txtVorgabeLand.EvrovanProzentAusgabeAktivieren = False
@@ -197,7 +197,7 @@ Partial Class AdrStandardwerte
         Me.txtReSkontosatz.EvrovanDataBoundProzentBox = False
         Me.txtReSkontosatz.EvrovanFormatEnabled = True
         Me.txtReSkontosatz.EvrovanFormatString = "#,##0.00"
-        Me.txtReSkontosatz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanString
+        Me.txtReSkontosatz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtReSkontosatz.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtReSkontosatz.EvrovanOnFocusTextSelected = False
         Me.txtReSkontosatz.EvrovanProzentAusgabeAktivieren = False
@@ -315,7 +315,7 @@ Partial Class AdrStandardwerte
         Me.txtPrSkontosatz.EvrovanDataBoundProzentBox = False
         Me.txtPrSkontosatz.EvrovanFormatEnabled = True
         Me.txtPrSkontosatz.EvrovanFormatString = "#,##0.00"
-        Me.txtPrSkontosatz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanString
+        Me.txtPrSkontosatz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtPrSkontosatz.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtPrSkontosatz.EvrovanOnFocusTextSelected = False
         Me.txtPrSkontosatz.EvrovanProzentAusgabeAktivieren = False

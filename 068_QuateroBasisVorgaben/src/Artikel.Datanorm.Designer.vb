@@ -371,7 +371,7 @@ Partial Class Artikel_Datanorm
         Me.btnPfadtesten.Location = New System.Drawing.Point(402, 15)
         Me.btnPfadtesten.Name = "btnPfadtesten"
         Me.btnPfadtesten.Size = New System.Drawing.Size(65, 50)
-        Me.btnPfadtesten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normal
+        Me.btnPfadtesten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPfadtesten.EvrovanClickOnEnter = False
         Me.btnPfadtesten.EvrovanImageKey = ""
         Me.btnPfadtesten.TabIndex = 33
@@ -398,7 +398,7 @@ Partial Class Artikel_Datanorm
         Me.ServerPfad_Suchen.Location = New System.Drawing.Point(370, 41)
         Me.ServerPfad_Suchen.Name = "ServerPfad_Suchen"
         Me.ServerPfad_Suchen.Size = New System.Drawing.Size(26, 24)
-        Me.ServerPfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.small
+        Me.ServerPfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.ServerPfad_Suchen.EvrovanClickOnEnter = False
         Me.ServerPfad_Suchen.EvrovanImageKey = "Suchen"
         Me.ServerPfad_Suchen.TabIndex = 32
@@ -410,7 +410,7 @@ Partial Class Artikel_Datanorm
         Me.ClientServerPfad_Suchen.Location = New System.Drawing.Point(370, 15)
         Me.ClientServerPfad_Suchen.Name = "ClientServerPfad_Suchen"
         Me.ClientServerPfad_Suchen.Size = New System.Drawing.Size(26, 24)
-        Me.ClientServerPfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.small
+        Me.ClientServerPfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.ClientServerPfad_Suchen.EvrovanClickOnEnter = False
         Me.ClientServerPfad_Suchen.EvrovanImageKey = "Suchen"
         Me.ClientServerPfad_Suchen.TabIndex = 29
@@ -474,7 +474,7 @@ Partial Class Artikel_Datanorm
         Me.Zip_Ziel_Pfad_Suchen.Location = New System.Drawing.Point(394, 45)
         Me.Zip_Ziel_Pfad_Suchen.Name = "Zip_Ziel_Pfad_Suchen"
         Me.Zip_Ziel_Pfad_Suchen.Size = New System.Drawing.Size(26, 24)
-        Me.Zip_Ziel_Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.small
+        Me.Zip_Ziel_Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.Zip_Ziel_Pfad_Suchen.EvrovanClickOnEnter = False
         Me.Zip_Ziel_Pfad_Suchen.EvrovanImageKey = "Suchen"
         Me.Zip_Ziel_Pfad_Suchen.TabIndex = 25
@@ -512,7 +512,7 @@ Partial Class Artikel_Datanorm
         Me.Zip_Quell_Pfad_Suchen.Location = New System.Drawing.Point(394, 41)
         Me.Zip_Quell_Pfad_Suchen.Name = "Zip_Quell_Pfad_Suchen"
         Me.Zip_Quell_Pfad_Suchen.Size = New System.Drawing.Size(26, 24)
-        Me.Zip_Quell_Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.small
+        Me.Zip_Quell_Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.Zip_Quell_Pfad_Suchen.EvrovanClickOnEnter = False
         Me.Zip_Quell_Pfad_Suchen.EvrovanImageKey = "Suchen"
         Me.Zip_Quell_Pfad_Suchen.TabIndex = 22
@@ -525,7 +525,7 @@ Partial Class Artikel_Datanorm
         Me.Festplatte_Pfad_Suchen.Location = New System.Drawing.Point(370, 15)
         Me.Festplatte_Pfad_Suchen.Name = "Festplatte_Pfad_Suchen"
         Me.Festplatte_Pfad_Suchen.Size = New System.Drawing.Size(26, 24)
-        Me.Festplatte_Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.small
+        Me.Festplatte_Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.Festplatte_Pfad_Suchen.EvrovanClickOnEnter = False
         Me.Festplatte_Pfad_Suchen.EvrovanImageKey = "Suchen"
         Me.Festplatte_Pfad_Suchen.TabIndex = 20
@@ -585,7 +585,7 @@ Partial Class Artikel_Datanorm
         Me.btnZuruecksetzen.Location = New System.Drawing.Point(204, 177)
         Me.btnZuruecksetzen.Name = "btnZuruecksetzen"
         Me.btnZuruecksetzen.Size = New System.Drawing.Size(81, 28)
-        Me.btnZuruecksetzen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normal
+        Me.btnZuruecksetzen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnZuruecksetzen.EvrovanClickOnEnter = False
         Me.btnZuruecksetzen.EvrovanImageKey = ""
         Me.btnZuruecksetzen.TabIndex = 34

@@ -189,7 +189,7 @@ Public Class Artikel_Datanorm
         End Try
         ' rc stays 0 when the call throws, so the result is then still True.
         If rc <> 0 Then
-            EvrovanMsgBox.Show(FehlerTxt, EvrovanMsgBoxStyle.OkOnly + EvrovanMsgBoxStyle.Critical, "Fehler beim Schreiben vom SQL-Server auf Server-Laufwerk")
+            EvrovanMsgBox.Show(FehlerTxt, EvrovanMsgBoxStyle.ButtonOKOnly + EvrovanMsgBoxStyle.PictureCritical, "Fehler beim Schreiben vom SQL-Server auf Server-Laufwerk")
             EvrovanService_Download_Test = False
         Else
 
@@ -285,7 +285,7 @@ ErrLoc:
         If My.Computer.FileSystem.DirectoryExists(UtilString.NZ(Festplatte_Pfad.Text, "")) Then
             'OK
         Else
-            If EvrovanMsgBox.Show("Das angegeben Verzeichnis existiert nicht", EvrovanMsgBoxStyle.EvrovanYesNo,
+            If EvrovanMsgBox.Show("Das angegeben Verzeichnis existiert nicht", EvrovanMsgBoxStyle.ButtonYesNoCustum,
                                "Verzeichnis anlegen",
                                "anderes Verzeichnis",
                                "Verzeichnis nicht angelegt") = MsgBoxResult.Yes Then
@@ -304,7 +304,7 @@ ErrLoc:
         ' IsDate accepts anything the current culture parses as a date or time, not only hh:mm.
         ' Cancelling keeps the focus in the box.
         If Not IsDate(tbxDataAutozeit.Text) Then
-            EvrovanMsgBox.Show("Bitte geben Sie die Uhrzeit im Format hh:mm ein", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Bitte geben Sie die Uhrzeit im Format hh:mm ein", EvrovanMsgBoxStyle.ButtonOKOnly)
             tbxDataAutozeit.Focus()
             e.Cancel = True
         End If
@@ -318,13 +318,13 @@ ErrLoc:
             ' the setting does not start the ticker in the running program.
             If Not MyReg.GetSetting("pm_TickerStarten", True) Then
                 If EvrovanMsgBox.Show("Damit diese Option funktionsfähig ist, muss der globale Ticker " & _
-                                   "gestartet sein", EvrovanMsgBoxStyle.EvrovanYesNo, _
+                                   "gestartet sein", EvrovanMsgBoxStyle.ButtonYesNoCustum, _
                                    "Ticker einschalten", "nicht einschalten", _
                                    "Ticker nicht gestartet") <> 0 Then
                     MyReg.SaveSetting("pm_TickerStarten", True)
                     Call EvrovanMsgBox.Show("Der Ticker wurde eingschaltet. Bitte vergeben Sie jetzt noch die " & _
                                          "gewünschte Uhrzeit und starten Sie dann das " & _
-                                         "quatero Programm neu", EvrovanMsgBoxStyle.OkOnly)
+                                         "quatero Programm neu", EvrovanMsgBoxStyle.ButtonOKOnly)
                 End If
             End If
         End If
@@ -332,7 +332,7 @@ ErrLoc:
 
     Private Sub btnZuruecksetzen_Click(sender As Object, e As EventArgs) Handles btnZuruecksetzen.Click
         If EvrovanMsgBox.Show("Die Preishistorie ALLER Händler löschen",
-                            EvrovanMsgBoxStyle.Exclamation Or EvrovanMsgBoxStyle.EvrovanYesNo,
+                            EvrovanMsgBoxStyle.PictureExclamation Or EvrovanMsgBoxStyle.ButtonYesNoCustum,
                             "Ja - Historie löschen",
                             "Abbrechen",
                             "Preishistorie löschen") <> 0 Then
@@ -354,7 +354,7 @@ ErrLoc:
             ' This is asked even if the truncate failed. cmd2 still holds its connection from
             ' above.
             If EvrovanMsgBox.Show("Soll die Erfassung der Preishistorie, bei allen Händlern, für die Zukunft ausgeschaltet werden",
-                              EvrovanMsgBoxStyle.Exclamation Or EvrovanMsgBoxStyle.EvrovanYesNo,
+                              EvrovanMsgBoxStyle.PictureExclamation Or EvrovanMsgBoxStyle.ButtonYesNoCustum,
                               "Ja - ohne Preishistorie arbeiten",
                               "Abbrechen",
                               "Preishistorie ausschalten") <> 0 Then

@@ -45,7 +45,7 @@ Partial Class Artikel_DELNotiz
         Me.grdDelNotiz.EvrovanDGVColsNotInvisible = Nothing
         Me.grdDelNotiz.EvrovanDGVEditColumns = Nothing
         Me.grdDelNotiz.EvrovanDGVRegistryKey = ""
-        Me.grdDelNotiz.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.KeineSpeicherung
+        Me.grdDelNotiz.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdDelNotiz.EvrovanDGVStyle = True
         Me.grdDelNotiz.TabIndex = 224
         '

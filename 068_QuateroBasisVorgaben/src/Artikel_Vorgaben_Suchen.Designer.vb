@@ -245,7 +245,7 @@ Partial Class Artikel_Vorgaben_Suchen
         Me.btnSuchWortNeu.Location = New System.Drawing.Point(191, 89)
         Me.btnSuchWortNeu.Name = "btnSuchWortNeu"
         Me.btnSuchWortNeu.Size = New System.Drawing.Size(256, 24)
-        Me.btnSuchWortNeu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnSuchWortNeu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSuchWortNeu.EvrovanClickOnEnter = False
         Me.btnSuchWortNeu.EvrovanImageKey = ""
         Me.btnSuchWortNeu.TabIndex = 49
@@ -1430,7 +1430,7 @@ Partial Class Artikel_Vorgaben_Suchen
         Me.Festplatte_Pfad_Suchen.Location = New System.Drawing.Point(357, 15)
         Me.Festplatte_Pfad_Suchen.Name = "Festplatte_Pfad_Suchen"
         Me.Festplatte_Pfad_Suchen.Size = New System.Drawing.Size(26, 24)
-        Me.Festplatte_Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small_Icon
+        Me.Festplatte_Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.Festplatte_Pfad_Suchen.EvrovanClickOnEnter = False
         Me.Festplatte_Pfad_Suchen.EvrovanImageKey = "Suchen"
         Me.Festplatte_Pfad_Suchen.TabIndex = 32

@@ -172,17 +172,17 @@ Public Class Artikel_Vorgaben_Suchen
 
     Private Sub ArtikelAlt_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ArtikelAlt.Click
         If Not ArtikelAlt.Checked Then
-            EvrovanMsgBox.Show("Neue Artikelverwaltung aktiv. Sie können jederzeit wieder auf die alte Maske umschalten", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Neue Artikelverwaltung aktiv. Sie können jederzeit wieder auf die alte Maske umschalten", EvrovanMsgBoxStyle.ButtonOKOnly)
         Else
-            EvrovanMsgBox.Show("Alte Artikelverwaltung aktiv. Sie können jederzeit wieder auf die neue Maske umschalten", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Alte Artikelverwaltung aktiv. Sie können jederzeit wieder auf die neue Maske umschalten", EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
     End Sub
 
     Private Sub MaxArtikelInBaum_TextWurdeGeaendert(ByVal sender As Object, ByVal e As System.EventArgs) Handles MaxArtikelInBaum.TextWurdeGeaendert
         ' NZ treats an empty box as 0, so clearing the field raises no message. Any value above
         ' 500 is set back to 500, so 750 becomes 500.
-        If NZ(MaxArtikelInBaum, 0) > 500 Then
-            EvrovanMsgBox.Show("Maximal 500 möglich", EvrovanMsgBoxStyle.OkOnly)
+        If Datentypen.UtilInt.NZ(MaxArtikelInBaum.Text, 0) > 500 Then
+            EvrovanMsgBox.Show("Maximal 500 möglich", EvrovanMsgBoxStyle.ButtonOKOnly)
             MaxArtikelInBaum.Text = 500
         End If
     End Sub
@@ -191,9 +191,9 @@ Public Class Artikel_Vorgaben_Suchen
 
         If EvrovanMsgBox.Show( _
                  "Der Aufbau der Suchwortdatei kann bis zu 5 Minuten dauern", _
-                 EvrovanMsgBoxStyle.YesNo, _
+                 EvrovanMsgBoxStyle.ButtonYesNoCustum, _
                  "Neu aufbauen", "Abbrechen") _
-         = EvrovanMsgBoxResult.Yes Then
+         = EvrovanMsgBoxResult.EvrovanYes Then
 
             'Aufbau ausführen
             Me.Cursor = Cursors.WaitCursor
@@ -210,7 +210,7 @@ Public Class Artikel_Vorgaben_Suchen
                 sqlcmd.Dispose()
                 sqlcmd = Nothing
 
-                EvrovanMsgBox.Show("Aufbau abgeschlossen", EvrovanMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("Aufbau abgeschlossen", EvrovanMsgBoxStyle.ButtonOKOnly)
             Catch ex As Exception
                 MsgBox("Fehler bei der Artikel_TextSuche_Aufbauen" & ex.ToString, MsgBoxStyle.Critical)
             End Try
@@ -225,13 +225,13 @@ Public Class Artikel_Vorgaben_Suchen
         If IsStringLeer(tbxKalkFaktorWarengrp.Text) = False Then
             tbxKalkFaktorWarengrp.Text = ReplaceKomma(tbxKalkFaktorWarengrp.Text)
             ' An invalid factor keeps the focus in the box and skips the activation notice.
-            If NumLeer(tbxKalkFaktorWarengrp.Text) Then
-                EvrovanMsgBox.Show("Bitte geben Sie einen gültigen Faltor ein z.B. 1.5", EvrovanMsgBoxStyle.OkOnly)
+            If Datentypen.UtilDouble.NumLeer(tbxKalkFaktorWarengrp.Text) Then
+                EvrovanMsgBox.Show("Bitte geben Sie einen gültigen Faltor ein z.B. 1.5", EvrovanMsgBoxStyle.ButtonOKOnly)
                 tbxKalkFaktorWarengrp.Focus()
                 Exit Sub
             Else
                 ' The notice appears on every leave while the box holds a valid, non-empty factor.
-                EvrovanMsgBox.Show("Durch die Eingabe dieses Faktors haben Sie die spezielle Kalkulation des Verkaufspreises über Warengruppen aktiviert. Alle anderen Berechnungsmethoden wurden außer Kraft gesetzt", EvrovanMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("Durch die Eingabe dieses Faktors haben Sie die spezielle Kalkulation des Verkaufspreises über Warengruppen aktiviert. Alle anderen Berechnungsmethoden wurden außer Kraft gesetzt", EvrovanMsgBoxStyle.ButtonOKOnly)
             End If
         End If
 

@@ -1736,7 +1736,7 @@ Partial Class Chef_dashboard_Vorgaben
         Me.StatistID.EvrovanDataBoundProzentBox = False
         Me.StatistID.EvrovanFormatEnabled = False
         Me.StatistID.EvrovanFormatString = "#,##0.00"
-        Me.StatistID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standart
+        Me.StatistID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.StatistID.EvrovanOnFocusCursorOnTextEnd = False
         Me.StatistID.EvrovanOnFocusTextSelected = False
         Me.StatistID.EvrovanProzentAusgabeAktivieren = False
@@ -1751,7 +1751,7 @@ Partial Class Chef_dashboard_Vorgaben
         Me.UeberID.EvrovanDataBoundProzentBox = False
         Me.UeberID.EvrovanFormatEnabled = False
         Me.UeberID.EvrovanFormatString = "#,##0.00"
-        Me.UeberID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standart
+        Me.UeberID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.UeberID.EvrovanOnFocusCursorOnTextEnd = False
         Me.UeberID.EvrovanOnFocusTextSelected = False
         Me.UeberID.EvrovanProzentAusgabeAktivieren = False
@@ -1765,7 +1765,7 @@ Partial Class Chef_dashboard_Vorgaben
         Me.ImportStart.Location = New System.Drawing.Point(364, 280)
         Me.ImportStart.Name = "ImportStart"
         Me.ImportStart.Size = New System.Drawing.Size(105, 32)
-        Me.ImportStart.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Breit
+        Me.ImportStart.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.ImportStart.EvrovanClickOnEnter = False
         Me.ImportStart.EvrovanImageKey = "OK"
         Me.ImportStart.TabIndex = 28
@@ -1782,7 +1782,7 @@ Partial Class Chef_dashboard_Vorgaben
         Me.SQL_Script.EvrovanDataBoundProzentBox = False
         Me.SQL_Script.EvrovanFormatEnabled = False
         Me.SQL_Script.EvrovanFormatString = "#,##0.00"
-        Me.SQL_Script.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standart
+        Me.SQL_Script.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.SQL_Script.EvrovanOnFocusCursorOnTextEnd = False
         Me.SQL_Script.EvrovanOnFocusTextSelected = False
         Me.SQL_Script.EvrovanProzentAusgabeAktivieren = False

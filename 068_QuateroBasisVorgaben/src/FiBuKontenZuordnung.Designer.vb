@@ -140,7 +140,7 @@ Partial Class FiBuKontenZuordnung
         Me.grdKrediKonten.EvrovanDGVColsNotInvisible = Nothing
         Me.grdKrediKonten.EvrovanDGVEditColumns = Nothing
         Me.grdKrediKonten.EvrovanDGVRegistryKey = ""
-        Me.grdKrediKonten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.EvrovanDGVSaveNothing
+        Me.grdKrediKonten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdKrediKonten.TabIndex = 1
         '
         'ColKrediID
@@ -207,7 +207,7 @@ Partial Class FiBuKontenZuordnung
         Me.grdDebiKonten.EvrovanDGVColsNotInvisible = Nothing
         Me.grdDebiKonten.EvrovanDGVEditColumns = Nothing
         Me.grdDebiKonten.EvrovanDGVRegistryKey = ""
-        Me.grdDebiKonten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.EvrovanDGVSaveNothing
+        Me.grdDebiKonten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdDebiKonten.TabIndex = 1
         '
         'ColDebiID
@@ -316,7 +316,7 @@ Partial Class FiBuKontenZuordnung
         Me.grdFiBuKonten.EvrovanDGVColsNotInvisible = Nothing
         Me.grdFiBuKonten.EvrovanDGVEditColumns = Nothing
         Me.grdFiBuKonten.EvrovanDGVRegistryKey = ""
-        Me.grdFiBuKonten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.EvrovanDGVSaveNothing
+        Me.grdFiBuKonten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdFiBuKonten.TabIndex = 2
         '
         'TabDebitorenFiBuKonten
@@ -401,7 +401,7 @@ Partial Class FiBuKontenZuordnung
         Me.grdFiBuKontenDebi.EvrovanDGVColsNotInvisible = Nothing
         Me.grdFiBuKontenDebi.EvrovanDGVEditColumns = Nothing
         Me.grdFiBuKontenDebi.EvrovanDGVRegistryKey = ""
-        Me.grdFiBuKontenDebi.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.EvrovanDGVSaveNothing
+        Me.grdFiBuKontenDebi.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdFiBuKontenDebi.TabIndex = 2
         '
         'TabKreditorenFiBuKonten
@@ -486,7 +486,7 @@ Partial Class FiBuKontenZuordnung
         Me.grdFiBuKontenKredi.EvrovanDGVColsNotInvisible = Nothing
         Me.grdFiBuKontenKredi.EvrovanDGVEditColumns = Nothing
         Me.grdFiBuKontenKredi.EvrovanDGVRegistryKey = ""
-        Me.grdFiBuKontenKredi.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.EvrovanDGVSaveNothing
+        Me.grdFiBuKontenKredi.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdFiBuKontenKredi.TabIndex = 2
         '
         'FiBuKontenZuordnung

@@ -131,7 +131,7 @@ Public Class FiBuKontenZuordnung
     End Sub
 
     Private Sub BindingNavigatorDeleteItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BindingNavigatorDeleteItem.Click
-        If EvrovanMsgBox.Show("Ausgewähltes Konto", CType(21114, EvrovanMsgBoxStyle), "Löschen", "Nicht löschen", "FiBuKontenZuordnung", "KontoLöschen") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Ausgewähltes Konto", CType(21114, EvrovanMsgBoxStyle), "Löschen", "Nicht löschen", "FiBuKontenZuordnung", "KontoLöschen") = EvrovanMsgBoxResult.EvrovanYes Then
             ' RemoveCurrent throws on an empty list. The row leaves the table only and reaches the
             ' database at the next save.
             If bsFiBuKonten.Count > 0 Then
@@ -141,7 +141,7 @@ Public Class FiBuKontenZuordnung
     End Sub
 
     Private Sub BindingNavigatorDeleteItemKredi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorDeleteItemKredi.Click
-        If EvrovanMsgBox.Show("Ausgewähltes Konto", CType(21114, EvrovanMsgBoxStyle), "Löschen", "Nicht löschen", "FiBuKontenZuordnung", "KontoLöschen") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Ausgewähltes Konto", CType(21114, EvrovanMsgBoxStyle), "Löschen", "Nicht löschen", "FiBuKontenZuordnung", "KontoLöschen") = EvrovanMsgBoxResult.EvrovanYes Then
             If bsFiBuKontenKredi.Count > 0 Then
                 bsFiBuKontenKredi.RemoveCurrent()
             End If
@@ -149,7 +149,7 @@ Public Class FiBuKontenZuordnung
     End Sub
 
     Private Sub BindingNavigatorDeleteItemDebi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorDeleteItemDebi.Click
-        If EvrovanMsgBox.Show("Ausgewähltes Konto", CType(21114, EvrovanMsgBoxStyle), "Löschen", "Nicht löschen", "FiBuKontenZuordnung", "KontoLöschen") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Ausgewähltes Konto", CType(21114, EvrovanMsgBoxStyle), "Löschen", "Nicht löschen", "FiBuKontenZuordnung", "KontoLöschen") = EvrovanMsgBoxResult.EvrovanYes Then
             If bsFiBuKontenDebi.Count > 0 Then
                 bsFiBuKontenDebi.RemoveCurrent()
             End If

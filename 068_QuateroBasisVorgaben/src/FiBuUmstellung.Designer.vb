@@ -95,7 +95,7 @@ Partial Class FiBuUmstellung
         Me.btnDebitorenUmstellen.Location = New System.Drawing.Point(16, 53)
         Me.btnDebitorenUmstellen.Name = "btnDebitorenUmstellen"
         Me.btnDebitorenUmstellen.Size = New System.Drawing.Size(151, 32)
-        Me.btnDebitorenUmstellen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normal
+        Me.btnDebitorenUmstellen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnDebitorenUmstellen.EvrovanClickOnEnter = False
         Me.btnDebitorenUmstellen.EvrovanImageKey = Nothing
         Me.btnDebitorenUmstellen.TabIndex = 0
@@ -112,7 +112,7 @@ Partial Class FiBuUmstellung
         Me.btnKreditorenUmstellen.Location = New System.Drawing.Point(16, 91)
         Me.btnKreditorenUmstellen.Name = "btnKreditorenUmstellen"
         Me.btnKreditorenUmstellen.Size = New System.Drawing.Size(151, 32)
-        Me.btnKreditorenUmstellen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normal
+        Me.btnKreditorenUmstellen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnKreditorenUmstellen.EvrovanClickOnEnter = False
         Me.btnKreditorenUmstellen.EvrovanImageKey = Nothing
         Me.btnKreditorenUmstellen.TabIndex = 1
@@ -158,7 +158,7 @@ Partial Class FiBuUmstellung
         Me.btnFreischaltung.Location = New System.Drawing.Point(355, 15)
         Me.btnFreischaltung.Name = "btnFreischaltung"
         Me.btnFreischaltung.Size = New System.Drawing.Size(151, 32)
-        Me.btnFreischaltung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normal
+        Me.btnFreischaltung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnFreischaltung.EvrovanClickOnEnter = False
         Me.btnFreischaltung.EvrovanImageKey = Nothing
         Me.btnFreischaltung.TabIndex = 6
@@ -174,7 +174,7 @@ Partial Class FiBuUmstellung
         Me.btnKrediZurück.Location = New System.Drawing.Point(186, 91)
         Me.btnKrediZurück.Name = "btnKrediZurück"
         Me.btnKrediZurück.Size = New System.Drawing.Size(151, 32)
-        Me.btnKrediZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normal
+        Me.btnKrediZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnKrediZurück.EvrovanClickOnEnter = False
         Me.btnKrediZurück.EvrovanImageKey = Nothing
         Me.btnKrediZurück.TabIndex = 5
@@ -191,7 +191,7 @@ Partial Class FiBuUmstellung
         Me.btnDebiZurück.Location = New System.Drawing.Point(186, 53)
         Me.btnDebiZurück.Name = "btnDebiZurück"
         Me.btnDebiZurück.Size = New System.Drawing.Size(151, 32)
-        Me.btnDebiZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normal
+        Me.btnDebiZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnDebiZurück.EvrovanClickOnEnter = False
         Me.btnDebiZurück.EvrovanImageKey = Nothing
         Me.btnDebiZurück.TabIndex = 4
@@ -208,7 +208,7 @@ Partial Class FiBuUmstellung
         Me.btnDebiKrediZurück.Location = New System.Drawing.Point(186, 15)
         Me.btnDebiKrediZurück.Name = "btnDebiKrediZurück"
         Me.btnDebiKrediZurück.Size = New System.Drawing.Size(151, 32)
-        Me.btnDebiKrediZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normal
+        Me.btnDebiKrediZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnDebiKrediZurück.EvrovanClickOnEnter = False
         Me.btnDebiKrediZurück.EvrovanImageKey = Nothing
         Me.btnDebiKrediZurück.TabIndex = 3
@@ -225,7 +225,7 @@ Partial Class FiBuUmstellung
         Me.btnDebiKrediUmstellen.Location = New System.Drawing.Point(16, 15)
         Me.btnDebiKrediUmstellen.Name = "btnDebiKrediUmstellen"
         Me.btnDebiKrediUmstellen.Size = New System.Drawing.Size(151, 32)
-        Me.btnDebiKrediUmstellen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normal
+        Me.btnDebiKrediUmstellen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnDebiKrediUmstellen.EvrovanClickOnEnter = False
         Me.btnDebiKrediUmstellen.EvrovanImageKey = Nothing
         Me.btnDebiKrediUmstellen.TabIndex = 2
@@ -290,7 +290,7 @@ Partial Class FiBuUmstellung
         Me.btnExportEditor.Location = New System.Drawing.Point(541, 247)
         Me.btnExportEditor.Name = "btnExportEditor"
         Me.btnExportEditor.Size = New System.Drawing.Size(26, 24)
-        Me.btnExportEditor.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.small
+        Me.btnExportEditor.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnExportEditor.EvrovanClickOnEnter = False
         Me.btnExportEditor.EvrovanImageKey = "Zuweisen"
         Me.btnExportEditor.TabIndex = 3
@@ -385,7 +385,7 @@ Partial Class FiBuUmstellung
         Me.grdScriptAusgabe.EvrovanDGVColsNotInvisible = Nothing
         Me.grdScriptAusgabe.EvrovanDGVEditColumns = Nothing
         Me.grdScriptAusgabe.EvrovanDGVRegistryKey = ""
-        Me.grdScriptAusgabe.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.appArbeitsplatz
+        Me.grdScriptAusgabe.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdScriptAusgabe.EvrovanDGVStyle = True
         Me.grdScriptAusgabe.TabIndex = 1
         '
@@ -437,7 +437,7 @@ Partial Class FiBuUmstellung
         Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = Nothing
-        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.noSave
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.EvrovanSplitContainer1.TabIndex = 7
         '
         'grdRech
@@ -460,7 +460,7 @@ Partial Class FiBuUmstellung
         Me.grdRech.EvrovanDGVColsNotInvisible = Nothing
         Me.grdRech.EvrovanDGVEditColumns = Nothing
         Me.grdRech.EvrovanDGVRegistryKey = ""
-        Me.grdRech.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.appArbeitsplatz
+        Me.grdRech.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdRech.EvrovanDGVStyle = True
         Me.grdRech.TabIndex = 6
         '
@@ -484,7 +484,7 @@ Partial Class FiBuUmstellung
         Me.grdBuch.EvrovanDGVColsNotInvisible = Nothing
         Me.grdBuch.EvrovanDGVEditColumns = Nothing
         Me.grdBuch.EvrovanDGVRegistryKey = ""
-        Me.grdBuch.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.appArbeitsplatz
+        Me.grdBuch.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdBuch.EvrovanDGVStyle = True
         Me.grdBuch.TabIndex = 7
         '
@@ -566,7 +566,7 @@ Partial Class FiBuUmstellung
         Me.EvrovanSplitContainer2.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer2.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer2.EvrovanSCSplitterRegistryKey = Nothing
-        Me.EvrovanSplitContainer2.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.noSave
+        Me.EvrovanSplitContainer2.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.EvrovanSplitContainer2.TabIndex = 8
         '
         'btnExecute
@@ -679,7 +679,7 @@ Partial Class FiBuUmstellung
         Me.grdSqlErg.EvrovanDGVColsNotInvisible = Nothing
         Me.grdSqlErg.EvrovanDGVEditColumns = Nothing
         Me.grdSqlErg.EvrovanDGVRegistryKey = ""
-        Me.grdSqlErg.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.appArbeitsplatz
+        Me.grdSqlErg.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdSqlErg.EvrovanDGVStyle = True
         Me.grdSqlErg.TabIndex = 7
         '

@@ -466,7 +466,7 @@ Public Class FiBuUmstellung
     End Function
 
     Private Function IsBestätigt() As Boolean
-        If Quatero.Basis.Forms.EvrovanMsgBox.Show("Wirklich ausführen?", Forms.EvrovanMsgBoxStyle.YesNo, "Ausführen", "Abbrechen", "Bestätigung") = Forms.EvrovanMsgBoxResult.Yes Then
+        If Quatero.Basis.Forms.EvrovanMsgBox.Show("Wirklich ausführen?", Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNoCustum, "Ausführen", "Abbrechen", "Bestätigung") = Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
             Return True
         Else
             Return False
@@ -607,7 +607,7 @@ Public Class FiBuUmstellung
     End Sub
 
     Private Sub btnSpeichern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpeichern.Click
-        If Quatero.Basis.Forms.EvrovanMsgBox.Show("Wirklich speichern?", Forms.EvrovanMsgBoxStyle.YesNo, "Speichern", "Abbrechen", "Bestätigung") = Forms.EvrovanMsgBoxResult.Yes Then
+        If Quatero.Basis.Forms.EvrovanMsgBox.Show("Wirklich speichern?", Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNoCustum, "Speichern", "Abbrechen", "Bestätigung") = Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
             Me.nSqlReRech.DataTable = CType(Me.grdRech.DataSource, DataTable)
             Me.nSqlReRech.SaveChanges()
 

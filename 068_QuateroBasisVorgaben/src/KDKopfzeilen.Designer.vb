@@ -64,7 +64,7 @@ Partial Class KDKopfzeilen
         Me.txtFuß.EvrovanDataBoundProzentBox = False
         Me.txtFuß.EvrovanFormatEnabled = False
         Me.txtFuß.EvrovanFormatString = "#,##0.00"
-        Me.txtFuß.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DezimalTrennzeichen
+        Me.txtFuß.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFuß.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFuß.EvrovanProzentAusgabeAktivieren = False
         Me.txtFuß.EvrovanProzentText = "0,00000"
@@ -95,7 +95,7 @@ Partial Class KDKopfzeilen
         Me.txtKopf2.EvrovanDataBoundProzentBox = False
         Me.txtKopf2.EvrovanFormatEnabled = False
         Me.txtKopf2.EvrovanFormatString = "#,##0.00"
-        Me.txtKopf2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DezimalTrennzeichen
+        Me.txtKopf2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtKopf2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtKopf2.EvrovanProzentAusgabeAktivieren = False
         Me.txtKopf2.EvrovanProzentText = "0,00000"
@@ -126,7 +126,7 @@ Partial Class KDKopfzeilen
         Me.txtKopf1.EvrovanDataBoundProzentBox = False
         Me.txtKopf1.EvrovanFormatEnabled = False
         Me.txtKopf1.EvrovanFormatString = "#,##0.00"
-        Me.txtKopf1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DezimalTrennzeichen
+        Me.txtKopf1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtKopf1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtKopf1.EvrovanProzentAusgabeAktivieren = False
         Me.txtKopf1.EvrovanProzentText = "0,00000"

@@ -50,7 +50,7 @@ Partial Class KDUmstellung
         Me.btnKDNeuUmstellen.Location = New System.Drawing.Point(11, 19)
         Me.btnKDNeuUmstellen.Name = "btnKDNeuUmstellen"
         Me.btnKDNeuUmstellen.Size = New System.Drawing.Size(241, 32)
-        Me.btnKDNeuUmstellen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standart
+        Me.btnKDNeuUmstellen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnKDNeuUmstellen.EvrovanClickOnEnter = False
         Me.btnKDNeuUmstellen.EvrovanImageKey = Nothing
         Me.btnKDNeuUmstellen.TabIndex = 1
@@ -120,7 +120,7 @@ Partial Class KDUmstellung
         Me.btnKDAltZurück.Location = New System.Drawing.Point(11, 19)
         Me.btnKDAltZurück.Name = "btnKDAltZurück"
         Me.btnKDAltZurück.Size = New System.Drawing.Size(225, 32)
-        Me.btnKDAltZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standart
+        Me.btnKDAltZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnKDAltZurück.EvrovanClickOnEnter = False
         Me.btnKDAltZurück.EvrovanImageKey = Nothing
         Me.btnKDAltZurück.TabIndex = 5
@@ -195,7 +195,7 @@ Partial Class KDUmstellung
         Me.btnExportEditor.Location = New System.Drawing.Point(541, 264)
         Me.btnExportEditor.Name = "btnExportEditor"
         Me.btnExportEditor.Size = New System.Drawing.Size(26, 24)
-        Me.btnExportEditor.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnExportEditor.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnExportEditor.EvrovanClickOnEnter = False
         Me.btnExportEditor.EvrovanImageKey = "Zuweisen"
         Me.btnExportEditor.TabIndex = 3

@@ -3,7 +3,6 @@ Imports Quatero.Basis.Datentypen
 Imports Quatero.Basis.Datenbank
 Imports System.Data.SqlClient
 Imports Quatero.Basis.IxmeTo
-Imports Microsoft.Office.Interop.Access
 
 ''' <summary>
 ''' Formular zur Konvertierung verschiedener Modulversionen untereinander
@@ -223,7 +222,7 @@ Public Class KDUmstellung
     ''' </summary>
     Private Function IsBestätigt() As Boolean
         ' Only Yes confirms. Any other result cancels.
-        If EvrovanMsgBox.Show("Wirklich ausführen?", EvrovanMsgBoxStyle.YesNo, "Ausführen", "Abbrechen", "Bestätigung") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Wirklich ausführen?", EvrovanMsgBoxStyle.ButtonYesNoCustum, "Ausführen", "Abbrechen", "Bestätigung") = EvrovanMsgBoxResult.EvrovanYes Then
             Return True
         End If
         Return False
@@ -316,7 +315,7 @@ Public Class KDUmstellung
 
     Private Sub OverWriteLastLog(ByVal Text As String)
         Try
-            Me.Invoke(New DelLiAusgabeRemoveAndAllLastLine((AddressOf LiAusgabeRemoveAndAllLastLine)), New Object() {Text})
+            Me.Invoke(New DelLiAusgabeRemoveAndAllLastLine(AddressOf LiAusgabeRemoveAndAllLastLine), New Object() {Text})
         Catch ex As Exception
         End Try
     End Sub

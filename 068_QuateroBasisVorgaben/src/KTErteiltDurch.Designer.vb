@@ -125,7 +125,7 @@ Partial Class KTErteiltDurch
         Me.grdvErteiltDurch.EvrovanDGVColsNotInvisible = Nothing
         Me.grdvErteiltDurch.EvrovanDGVEditColumns = Nothing
         Me.grdvErteiltDurch.EvrovanDGVRegistryKey = "AuAnVorgabeStatusDGV"
-        Me.grdvErteiltDurch.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveToRegistry
+        Me.grdvErteiltDurch.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdvErteiltDurch.TabIndex = 3
         '
         'Name

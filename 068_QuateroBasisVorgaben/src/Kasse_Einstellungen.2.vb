@@ -168,9 +168,9 @@ Partial Public Class Kasse_Einstellungen
             Dim KassenNr As Integer = CType(dr.Cells("KassenNr").Value, Integer)
 
 
-            Dim res As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Achtung - Sie beabsichtigen die " & " aktive Kasse: " & KassenNr.ToString & " zu löschen. Sollten bereits Buchungen auf diese Kasse vorgenommen worden sein, werden diese nicht gelöscht", EvrovanMsgBoxStyle.Exclamation Or EvrovanMsgBoxStyle.YesNo, "Kasse löschen", "Abbrechen", "Kasse löschen")
+            Dim res As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Achtung - Sie beabsichtigen die " & " aktive Kasse: " & KassenNr.ToString & " zu löschen. Sollten bereits Buchungen auf diese Kasse vorgenommen worden sein, werden diese nicht gelöscht", EvrovanMsgBoxStyle.PictureExclamation Or EvrovanMsgBoxStyle.ButtonYesNoCustum, "Kasse löschen", "Abbrechen", "Kasse löschen")
 
-            If res = EvrovanMsgBoxResult.Yes Then
+            If res = EvrovanMsgBoxResult.EvrovanYes Then
                 Dim strSql As String = "DELETE FROM Kassen WHERE KassenNr=" & KassenNr
 
                 ' The delete runs directly on the database. The grid is reloaded because its table

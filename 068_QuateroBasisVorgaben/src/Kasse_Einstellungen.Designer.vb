@@ -1260,7 +1260,7 @@ Partial Class Kasse_Einstellungen
         Me.VorgabeStandardTextBox3.EvrovanDataBoundProzentBox = False
         Me.VorgabeStandardTextBox3.EvrovanFormatEnabled = False
         Me.VorgabeStandardTextBox3.EvrovanFormatString = "#,##0.00"
-        Me.VorgabeStandardTextBox3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NotSet
+        Me.VorgabeStandardTextBox3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.VorgabeStandardTextBox3.EvrovanOnFocusCursorOnTextEnd = False
         Me.VorgabeStandardTextBox3.EvrovanOnFocusTextSelected = False
         Me.VorgabeStandardTextBox3.EvrovanProzentAusgabeAktivieren = False
@@ -1306,7 +1306,7 @@ Partial Class Kasse_Einstellungen
         Me.VorgabeStandardTextBox1.EvrovanDataBoundProzentBox = False
         Me.VorgabeStandardTextBox1.EvrovanFormatEnabled = False
         Me.VorgabeStandardTextBox1.EvrovanFormatString = "#,##0.00"
-        Me.VorgabeStandardTextBox1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NotSet
+        Me.VorgabeStandardTextBox1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.VorgabeStandardTextBox1.EvrovanOnFocusCursorOnTextEnd = False
         Me.VorgabeStandardTextBox1.EvrovanOnFocusTextSelected = False
         Me.VorgabeStandardTextBox1.EvrovanProzentAusgabeAktivieren = False
@@ -1346,7 +1346,7 @@ Partial Class Kasse_Einstellungen
         Me.VorgabeStandardTextBox2.EvrovanDataBoundProzentBox = False
         Me.VorgabeStandardTextBox2.EvrovanFormatEnabled = False
         Me.VorgabeStandardTextBox2.EvrovanFormatString = "#,##0.00"
-        Me.VorgabeStandardTextBox2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NotSet
+        Me.VorgabeStandardTextBox2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.VorgabeStandardTextBox2.EvrovanOnFocusCursorOnTextEnd = False
         Me.VorgabeStandardTextBox2.EvrovanOnFocusTextSelected = False
         Me.VorgabeStandardTextBox2.EvrovanProzentAusgabeAktivieren = False

@@ -70,7 +70,7 @@ Partial Class KontoÜberwBuchtexte
         Me.btnPlatzhalterDebi.Location = New System.Drawing.Point(387, 17)
         Me.btnPlatzhalterDebi.Name = "btnPlatzhalterDebi"
         Me.btnPlatzhalterDebi.Size = New System.Drawing.Size(129, 23)
-        Me.btnPlatzhalterDebi.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Full
+        Me.btnPlatzhalterDebi.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnPlatzhalterDebi.EvrovanClickOnEnter = False
         Me.btnPlatzhalterDebi.EvrovanImageKey = Nothing
         Me.btnPlatzhalterDebi.TabIndex = 19
@@ -82,7 +82,7 @@ Partial Class KontoÜberwBuchtexte
         Me.btnPlatzhalterKredi.Location = New System.Drawing.Point(387, 43)
         Me.btnPlatzhalterKredi.Name = "btnPlatzhalterKredi"
         Me.btnPlatzhalterKredi.Size = New System.Drawing.Size(129, 23)
-        Me.btnPlatzhalterKredi.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Full
+        Me.btnPlatzhalterKredi.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnPlatzhalterKredi.EvrovanClickOnEnter = False
         Me.btnPlatzhalterKredi.EvrovanImageKey = Nothing
         Me.btnPlatzhalterKredi.TabIndex = 18
@@ -213,7 +213,7 @@ Partial Class KontoÜberwBuchtexte
         Me.grdBuchungstexte.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn4)
         Me.grdBuchungstexte.EvrovanDGVEditColumns = Nothing
         Me.grdBuchungstexte.EvrovanDGVRegistryKey = "KonoüberwVorgabe_grdBuchungstexte"
-        Me.grdBuchungstexte.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.No
+        Me.grdBuchungstexte.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdBuchungstexte.EvrovanDGVStyle = True
         Me.grdBuchungstexte.TabIndex = 0
         '

@@ -354,7 +354,7 @@ Partial Class MareonVorgaben
         Me.btnStandard.Location = New System.Drawing.Point(428, 67)
         Me.btnStandard.Name = "btnStandard"
         Me.btnStandard.Size = New System.Drawing.Size(84, 23)
-        Me.btnStandard.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Sizable
+        Me.btnStandard.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnStandard.EvrovanClickOnEnter = False
         Me.btnStandard.EvrovanImageKey = Nothing
         Me.btnStandard.TabIndex = 29

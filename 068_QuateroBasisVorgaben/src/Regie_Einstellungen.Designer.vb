@@ -145,7 +145,7 @@ Partial Class Regie_Einstellungen
         Me.tbxBeschreibung.EvrovanDataBoundProzentBox = False
         Me.tbxBeschreibung.EvrovanFormatEnabled = False
         Me.tbxBeschreibung.EvrovanFormatString = "#,##0.00"
-        Me.tbxBeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.IsDecimal
+        Me.tbxBeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxBeschreibung.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxBeschreibung.EvrovanOnFocusTextSelected = False
         Me.tbxBeschreibung.EvrovanProzentAusgabeAktivieren = False
@@ -177,7 +177,7 @@ Partial Class Regie_Einstellungen
         Me.btnPlatzhalter.Margin = New System.Windows.Forms.Padding(6, 6, 6, 6)
         Me.btnPlatzhalter.Name = "btnPlatzhalter"
         Me.btnPlatzhalter.Size = New System.Drawing.Size(210, 62)
-        Me.btnPlatzhalter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.EvrovanButtonSize_Normal_15
+        Me.btnPlatzhalter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalter.EvrovanClickOnEnter = False
         Me.btnPlatzhalter.EvrovanImageKey = Nothing
         Me.btnPlatzhalter.TabIndex = 1

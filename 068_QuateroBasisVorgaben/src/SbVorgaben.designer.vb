@@ -54,7 +54,7 @@ Partial Class SbVorgaben
     Me.btnClientPfad.Location = New System.Drawing.Point(536, 67)
     Me.btnClientPfad.Name = "btnClientPfad"
     Me.btnClientPfad.Size = New System.Drawing.Size(26, 24)
-    Me.btnClientPfad.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Smalll
+    Me.btnClientPfad.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
     Me.btnClientPfad.EvrovanClickOnEnter = False
     Me.btnClientPfad.EvrovanImageKey = Nothing
     Me.btnClientPfad.TabIndex = 8
@@ -85,7 +85,7 @@ Partial Class SbVorgaben
     Me.txtClientPfad.VorgabeInfoText = "Der Pfad am Server aus Sicht des Clients. (Freigabepfad) "
     Me.txtClientPfad.VorgabeKey = "Sb_PDFClientPfad"
     Me.txtClientPfad.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.None
-    Me.txtClientPfad.VorgabeTyp = Quatero.Basis.VorgabeType.GlobalValue
+    Me.txtClientPfad.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
     '
     'chkPDFÖffnen
     '
@@ -100,7 +100,7 @@ Partial Class SbVorgaben
     Me.chkPDFÖffnen.VorgabeInfoText = "Ob nach dem herunterladen die PDF automatisch geöffnet werden soll."
     Me.chkPDFÖffnen.VorgabeKey = "Sb_PDFÖffnen"
     Me.chkPDFÖffnen.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.None
-    Me.chkPDFÖffnen.VorgabeTyp = Quatero.Basis.VorgabeType.GlobalValue
+    Me.chkPDFÖffnen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
     '
     'GroupBox2
     '
@@ -129,7 +129,7 @@ Partial Class SbVorgaben
         "ll."
     Me.txtPDFZielpfad.VorgabeKey = "Sb_PDFZielPfad"
     Me.txtPDFZielpfad.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.None
-    Me.txtPDFZielpfad.VorgabeTyp = Quatero.Basis.VorgabeType.GlobalValue
+    Me.txtPDFZielpfad.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
     '
     'EvrovanLabel1
     '

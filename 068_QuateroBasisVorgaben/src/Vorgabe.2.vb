@@ -4,7 +4,7 @@ Imports Quatero.Controls
 Imports Quatero.Basis.Datentypen
 Imports System.Data.SqlClient
 Imports System.Xml.Serialization
-Imports VorgabeApp
+Imports Quatero.Basis.Vorgaben.VorgabeApp
 
 
 ''' <summary>
@@ -429,7 +429,7 @@ End Class
            ' The implementation is loaded at run time, chosen by the net mode and by
            ' App.Softwarehaus.
            If App.ProgrammModus.ProgrammNetModus = ProgrammNetModus.NetOnlyWPF Then
-               If App.Softwarehaus = Softwarehaus.Belletra Then
+               If App.Softwarehaus = BaseSoftwarehausOption.QuaveTix Then
                    MsgBox("LiBraS unterstützt NetOnlyWPF Modus noch nicht! Bitte kontaktieren Sie den LiBraS Support!", MsgBoxStyle.Exclamation, "Programmeinstellungen")
                Else
                    Dim ClassLoader As ClassLoader = New ClassLoader("Quatero.Programmeinstellungen, Version=1.0.0.0, Culture=neutral, PublicKeyToken=350f398347d97b6f", "C:\quatero.net\DLLs\Quatero.Programmeinstellungen.exe", "Quatero.Programmeinstellungen.MainServiceProvider")
@@ -440,7 +440,7 @@ End Class
                End If
            Else
                Dim ClassLoader As ClassLoader
-               If App.Softwarehaus = Softwarehaus.Belletra Then
+               If App.Softwarehaus = BaseSoftwarehausOption.QuaveTix Then
                    ClassLoader = New ClassLoader("Belletra.Programmeinstellungen.Schnittstellen, Version=1.0.0.0, Culture=neutral, PublicKeyToken=92a421610a714c56", "C:\belletra.net\DLLs-Elrazo\Belletra.Programmeinstellungen.Schnittstellen.dll", "Belletra.Programmeinstellungen.Schnittstellen.ClientStarter")
                Else
                    ClassLoader = New ClassLoader("Quatero.Programmeinstellungen.Schnittstellen, Version=1.0.0.0, Culture=neutral, PublicKeyToken=96aa737197911de9", "C:\quatero.net\DLLs\Quatero.Programmeinstellungen.Schnittstellen.dll", "Quatero.Programmeinstellungen.Schnittstellen.ClientStarter")

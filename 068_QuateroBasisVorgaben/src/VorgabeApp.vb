@@ -14,7 +14,7 @@ Public Class VorgabeApp
   ''' </summary>
   Public Shared Property IgnoreZugriffRecht As Boolean = False
   Private Shared s_AccessApplication As Access.Application
-  Private Shared s_ZugriffRecht As IZugriffRecht
+  Private Shared s_ZugriffRecht As Datentypen.IZugriffRecht
   Private Shared s_ProgPfad As IProgPfad
   Private Shared s_ProgLog As IProgLog
   Private Shared s_App As IAppProvider
@@ -253,7 +253,7 @@ Public Class VorgabeApp
   Private Shared Function IsProgramOptionsNeuAktiv(ByVal BaumConfigFile As VorgabeBaumConfigFile) As Boolean
     ' Order matters. The Softwarehaus test comes first, so for this ID the result is False even
     ' for the BetaWpf tree.
-    If UtilForm.Softwarehaus = UtilForm.IDs.Evrovan_International_Solutions Then Return False
+    If UtilForm.Softwarehaus = BaseSoftwarehausOption.Evrovan Then Return False
     ' The BetaWpf tree forces the new options without reading the database.
     If BaumConfigFile = VorgabeBaumConfigFile.VorgabeBaumConfigEvrovanBetaWpf Then Return True
     ' A missing or unreadable row counts as False.
@@ -274,11 +274,11 @@ Public Class VorgabeApp
   ''' <summary>
   ''' Must be assigned before any Open method runs unless IgnoreZugriffRecht is True.
   ''' </summary>
-  Public Shared Property ZugriffRecht() As IZugriffRecht
+  Public Shared Property ZugriffRecht() As Datentypen.IZugriffRecht
     Get
       Return s_ZugriffRecht
     End Get
-    Set(ByVal Value As IZugriffRecht)
+    Set(ByVal Value As Datentypen.IZugriffRecht)
       s_ZugriffRecht = Value
     End Set
   End Property

@@ -26,8 +26,8 @@ Public Class VorgabeForm
         EvrovanFormInAccessMDI = False
         ' These are applied on every Load, so they override whatever a derived form's designer set
         ' in its constructor.
-        EvrovanFormModul = EvrovanFormModul.Unbekannt
-        EvrovanFormWindowSaveOption = UtilFormWindowSaveOption.BereichLoeschenUndAlle
+        EvrovanFormModul = EvrovanFormModul.Allgemein
+        EvrovanFormWindowSaveOption = FormsCore.UtilFormWindowSaveOption.SaveNone
         EvrovanFormAutoBackColorEnabled = False
         Me.BackColor = Color.Transparent
         ' Values are loaded after the layout settings above, before the form is first shown.
@@ -287,7 +287,7 @@ Public Class VorgabeForm
                         RegistryInt.SaveSetting(rdo.VorgabeRegistrySection, _
                                                  rdo.VorgabeKey, _
                                                  rdo.VorgabeSelectedValue, _
-                                                 rdo.VorgabeDefaultValue)
+                                                 CInt(rdo.VorgabeDefaultValue))
                     End If
                 End If
         End Select

@@ -105,7 +105,7 @@ Partial Class VorgabeMainForm
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.GetDatenEinstellungen
+        Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.Vorgabewerte
         Me.EvrovanFormWindowSaveOption = CType(0, Basis.FormsCore.UtilFormWindowSaveOption)
         Me.Text = "Programmeinstellungen"
         Me.StatusStripInfo.ResumeLayout(False)

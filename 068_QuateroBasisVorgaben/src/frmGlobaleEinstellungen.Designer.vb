@@ -135,7 +135,7 @@ Partial Class frmGlobaleEinstellungen
         Me.txtArbeitswert.EvrovanDataBoundProzentBox = False
         Me.txtArbeitswert.EvrovanFormatEnabled = True
         Me.txtArbeitswert.EvrovanFormatString = "#0"
-        Me.txtArbeitswert.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.IntegerSet
+        Me.txtArbeitswert.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtArbeitswert.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtArbeitswert.EvrovanOnFocusTextSelected = True
         Me.txtArbeitswert.EvrovanProzentAusgabeAktivieren = False
@@ -165,7 +165,7 @@ Partial Class frmGlobaleEinstellungen
         Me.btnWebserviceConfig.Location = New System.Drawing.Point(19, 34)
         Me.btnWebserviceConfig.Name = "btnWebserviceConfig"
         Me.btnWebserviceConfig.Size = New System.Drawing.Size(190, 31)
-        Me.btnWebserviceConfig.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnWebserviceConfig.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnWebserviceConfig.EvrovanClickOnEnter = False
         Me.btnWebserviceConfig.EvrovanImageKey = Nothing
         Me.btnWebserviceConfig.TabIndex = 0

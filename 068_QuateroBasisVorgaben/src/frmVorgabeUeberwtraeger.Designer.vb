@@ -148,7 +148,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.btnPlatzhalterDebi.Location = New System.Drawing.Point(448, 47)
         Me.btnPlatzhalterDebi.Name = "btnPlatzhalterDebi"
         Me.btnPlatzhalterDebi.Size = New System.Drawing.Size(129, 23)
-        Me.btnPlatzhalterDebi.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.NormalSize
+        Me.btnPlatzhalterDebi.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterDebi.EvrovanClickOnEnter = False
         Me.btnPlatzhalterDebi.EvrovanImageKey = Nothing
         Me.btnPlatzhalterDebi.TabIndex = 17
@@ -160,7 +160,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.btnPlatzhalterKredi.Location = New System.Drawing.Point(448, 99)
         Me.btnPlatzhalterKredi.Name = "btnPlatzhalterKredi"
         Me.btnPlatzhalterKredi.Size = New System.Drawing.Size(129, 23)
-        Me.btnPlatzhalterKredi.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.NormalSize
+        Me.btnPlatzhalterKredi.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterKredi.EvrovanClickOnEnter = False
         Me.btnPlatzhalterKredi.EvrovanImageKey = Nothing
         Me.btnPlatzhalterKredi.TabIndex = 16
@@ -306,7 +306,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.txtFormId.EvrovanDataBoundProzentBox = False
         Me.txtFormId.EvrovanFormatEnabled = True
         Me.txtFormId.EvrovanFormatString = "#,#0.0"
-        Me.txtFormId.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValueTypeSingle
+        Me.txtFormId.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFormId.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFormId.EvrovanOnFocusTextSelected = False
         Me.txtFormId.EvrovanProzentAusgabeAktivieren = False
@@ -323,7 +323,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.btnDrucken.Location = New System.Drawing.Point(476, 243)
         Me.btnDrucken.Name = "btnDrucken"
         Me.btnDrucken.Size = New System.Drawing.Size(105, 32)
-        Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.BigSize
+        Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnDrucken.EvrovanClickOnEnter = False
         Me.btnDrucken.EvrovanImageKey = "Drucken"
         Me.btnDrucken.TabIndex = 38
@@ -340,7 +340,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.txtUeberweisungY.EvrovanDataBoundProzentBox = False
         Me.txtUeberweisungY.EvrovanFormatEnabled = False
         Me.txtUeberweisungY.EvrovanFormatString = "#,##0.00"
-        Me.txtUeberweisungY.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValueTypeSingle
+        Me.txtUeberweisungY.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUeberweisungY.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtUeberweisungY.EvrovanOnFocusTextSelected = False
         Me.txtUeberweisungY.EvrovanProzentAusgabeAktivieren = False
@@ -358,7 +358,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.txtUeberweisungX.EvrovanDataBoundProzentBox = False
         Me.txtUeberweisungX.EvrovanFormatEnabled = False
         Me.txtUeberweisungX.EvrovanFormatString = "#,##0.00"
-        Me.txtUeberweisungX.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValueTypeSingle
+        Me.txtUeberweisungX.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUeberweisungX.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtUeberweisungX.EvrovanOnFocusTextSelected = False
         Me.txtUeberweisungX.EvrovanProzentAusgabeAktivieren = False
@@ -390,7 +390,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.btnBearbeiten.Location = New System.Drawing.Point(441, 53)
         Me.btnBearbeiten.Name = "btnBearbeiten"
         Me.btnBearbeiten.Size = New System.Drawing.Size(81, 23)
-        Me.btnBearbeiten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.NormalSize
+        Me.btnBearbeiten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnBearbeiten.EvrovanClickOnEnter = False
         Me.btnBearbeiten.EvrovanImageKey = Nothing
         Me.btnBearbeiten.TabIndex = 31
@@ -402,7 +402,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.btnCFGAuswahl.Location = New System.Drawing.Point(416, 53)
         Me.btnCFGAuswahl.Name = "btnCFGAuswahl"
         Me.btnCFGAuswahl.Size = New System.Drawing.Size(24, 23)
-        Me.btnCFGAuswahl.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.NormalSize
+        Me.btnCFGAuswahl.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnCFGAuswahl.EvrovanClickOnEnter = False
         Me.btnCFGAuswahl.EvrovanImageKey = Nothing
         Me.btnCFGAuswahl.TabIndex = 30
@@ -434,7 +434,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.txtUeberweisungX_Anzeige.EvrovanDataBoundProzentBox = False
         Me.txtUeberweisungX_Anzeige.EvrovanFormatEnabled = True
         Me.txtUeberweisungX_Anzeige.EvrovanFormatString = "#,#0.0"
-        Me.txtUeberweisungX_Anzeige.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValueTypeSingle
+        Me.txtUeberweisungX_Anzeige.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUeberweisungX_Anzeige.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtUeberweisungX_Anzeige.EvrovanOnFocusTextSelected = False
         Me.txtUeberweisungX_Anzeige.EvrovanProzentAusgabeAktivieren = False
@@ -458,7 +458,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.txtUeberweisungY_Anzeige.EvrovanDataBoundProzentBox = False
         Me.txtUeberweisungY_Anzeige.EvrovanFormatEnabled = True
         Me.txtUeberweisungY_Anzeige.EvrovanFormatString = "#,#0.0"
-        Me.txtUeberweisungY_Anzeige.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValueTypeSingle
+        Me.txtUeberweisungY_Anzeige.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUeberweisungY_Anzeige.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtUeberweisungY_Anzeige.EvrovanOnFocusTextSelected = False
         Me.txtUeberweisungY_Anzeige.EvrovanProzentAusgabeAktivieren = False
@@ -637,7 +637,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.txtVorlagedatei.EvrovanDataBoundProzentBox = False
         Me.txtVorlagedatei.EvrovanFormatEnabled = False
         Me.txtVorlagedatei.EvrovanFormatString = "#,##0.00"
-        Me.txtVorlagedatei.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValueTypeSingle
+        Me.txtVorlagedatei.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVorlagedatei.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVorlagedatei.EvrovanOnFocusTextSelected = False
         Me.txtVorlagedatei.EvrovanProzentAusgabeAktivieren = False
@@ -653,7 +653,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.txtBeschreibung.EvrovanDataBoundProzentBox = False
         Me.txtBeschreibung.EvrovanFormatEnabled = False
         Me.txtBeschreibung.EvrovanFormatString = "#,##0.00"
-        Me.txtBeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValueTypeSingle
+        Me.txtBeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBeschreibung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBeschreibung.EvrovanOnFocusTextSelected = False
         Me.txtBeschreibung.EvrovanProzentAusgabeAktivieren = False
@@ -683,7 +683,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.btnFormulartypErstellen.Location = New System.Drawing.Point(386, 17)
         Me.btnFormulartypErstellen.Name = "btnFormulartypErstellen"
         Me.btnFormulartypErstellen.Size = New System.Drawing.Size(26, 24)
-        Me.btnFormulartypErstellen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.NormalSize
+        Me.btnFormulartypErstellen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnFormulartypErstellen.EvrovanClickOnEnter = False
         Me.btnFormulartypErstellen.EvrovanImageKey = "Refresh"
         Me.btnFormulartypErstellen.TabIndex = 30
@@ -694,7 +694,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.btnFormualrassisten.Location = New System.Drawing.Point(358, 17)
         Me.btnFormualrassisten.Name = "btnFormualrassisten"
         Me.btnFormualrassisten.Size = New System.Drawing.Size(24, 23)
-        Me.btnFormualrassisten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.NormalSize
+        Me.btnFormualrassisten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnFormualrassisten.EvrovanClickOnEnter = False
         Me.btnFormualrassisten.EvrovanImageKey = Nothing
         Me.btnFormualrassisten.TabIndex = 29

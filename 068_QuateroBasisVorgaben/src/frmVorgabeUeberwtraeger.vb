@@ -36,7 +36,7 @@ Public Class frmVorgabeUeberwtraeger
         ' This expects bs at its first row and walks forward. If no FormId matches, the last row
         ' stays current.
         For i = 0 To bs.Count - 1
-            If UtilControls.GetPropertyInt(bs, "FormId") = ID Then
+            If FormsCore.UtilControlsCore.GetPropertyInt(bs, "FormId") = ID Then
                 Exit For
             End If
             bs.MoveNext()
@@ -192,7 +192,7 @@ Public Class frmVorgabeUeberwtraeger
     ''' </summary>
     Private Sub BindingNavigatorDeleteItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorDeleteItem.Click
 
-        If Forms.EvrovanMsgBox.Show("Aktuelle Überweisungsvorlage", EvrovanMsgBoxStyle.Information + EvrovanMsgBoxStyle.DefaultButton2 _
+        If EvrovanMsgBox.Show("Aktuelle Überweisungsvorlage", EvrovanMsgBoxStyle.PictureInformation + EvrovanMsgBoxStyle.DefaultButtonNo _
         + MsgBoxStyle.YesNo, "Löschen", ("Nicht löschen"), "KreditorenVorgaben", "ÜberwVorlLoeschen") = MsgBoxResult.Yes Then
             If bs.Count > 0 Then
                 bs.RemoveCurrent()

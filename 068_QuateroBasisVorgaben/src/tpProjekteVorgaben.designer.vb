@@ -42,7 +42,7 @@ Partial Class tpProjekteVorgaben
         Me.btnTpProjekteConfig.Location = New System.Drawing.Point(18, 29)
         Me.btnTpProjekteConfig.Name = "btnTpProjekteConfig"
         Me.btnTpProjekteConfig.Size = New System.Drawing.Size(283, 48)
-        Me.btnTpProjekteConfig.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnTpProjekteConfig.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnTpProjekteConfig.EvrovanClickOnEnter = False
         Me.btnTpProjekteConfig.EvrovanImageKey = Nothing
         Me.btnTpProjekteConfig.TabIndex = 1

@@ -63,7 +63,7 @@ Partial Class tpVorgabeOutlookText
         Me.btnPlatzhalterBetreff.Location = New System.Drawing.Point(412, 17)
         Me.btnPlatzhalterBetreff.Name = "btnPlatzhalterBetreff"
         Me.btnPlatzhalterBetreff.Size = New System.Drawing.Size(96, 23)
-        Me.btnPlatzhalterBetreff.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnPlatzhalterBetreff.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterBetreff.EvrovanClickOnEnter = False
         Me.btnPlatzhalterBetreff.EvrovanImageKey = Nothing
         Me.btnPlatzhalterBetreff.TabIndex = 27
@@ -76,7 +76,7 @@ Partial Class tpVorgabeOutlookText
         Me.btnPlatzhalterOrt.Location = New System.Drawing.Point(412, 43)
         Me.btnPlatzhalterOrt.Name = "btnPlatzhalterOrt"
         Me.btnPlatzhalterOrt.Size = New System.Drawing.Size(96, 23)
-        Me.btnPlatzhalterOrt.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnPlatzhalterOrt.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterOrt.EvrovanClickOnEnter = False
         Me.btnPlatzhalterOrt.EvrovanImageKey = Nothing
         Me.btnPlatzhalterOrt.TabIndex = 26
@@ -153,7 +153,7 @@ Partial Class tpVorgabeOutlookText
         Me.btnStandard.Location = New System.Drawing.Point(412, 273)
         Me.btnStandard.Name = "btnStandard"
         Me.btnStandard.Size = New System.Drawing.Size(96, 23)
-        Me.btnStandard.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnStandard.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnStandard.EvrovanClickOnEnter = False
         Me.btnStandard.EvrovanImageKey = Nothing
         Me.btnStandard.TabIndex = 21
@@ -177,7 +177,7 @@ Partial Class tpVorgabeOutlookText
         Me.btnPlatzhalterTermintext.Location = New System.Drawing.Point(412, 71)
         Me.btnPlatzhalterTermintext.Name = "btnPlatzhalterTermintext"
         Me.btnPlatzhalterTermintext.Size = New System.Drawing.Size(96, 23)
-        Me.btnPlatzhalterTermintext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnPlatzhalterTermintext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterTermintext.EvrovanClickOnEnter = False
         Me.btnPlatzhalterTermintext.EvrovanImageKey = Nothing
         Me.btnPlatzhalterTermintext.TabIndex = 18

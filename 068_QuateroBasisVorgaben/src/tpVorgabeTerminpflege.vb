@@ -65,10 +65,10 @@ Public Class tpVorgabeTerminpflege
 
         Dim cmd As New Data.SqlClient.SqlCommand
 
-        Dim result As EvrovanMsgBoxResult = EvrovanMsgBoxResult.No
-        result = EvrovanMsgBox.Show("Sie beabsichtigen " & grdAuswahl.RowCount & " Sätze zu löschen!", EvrovanMsgBoxStyle.YesNo, "Löschen", "Abbrechen", "!!! Achtung !!!")
+        Dim result As EvrovanMsgBoxResult = EvrovanMsgBoxResult.EvrovanNo
+        result = EvrovanMsgBox.Show("Sie beabsichtigen " & grdAuswahl.RowCount & " Sätze zu löschen!", EvrovanMsgBoxStyle.ButtonYesNoCustum, "Löschen", "Abbrechen", "!!! Achtung !!!")
 
-        If result = EvrovanMsgBoxResult.Yes Then
+        If result = EvrovanMsgBoxResult.EvrovanYes Then
             ' The delete runs the XML command for the same SubID. It does not use the rows shown
             ' in the grid.
             Dim drs() As DataRow = dtPflege.Select("SubID='" & cmbAbfragen.SelectedValue & "' AND Type='DELETE'")
