@@ -10,7 +10,8 @@ Public Class FormManager
 
     Public Event MessageLoopExit()
 
-    Private m_Context As SynchronizationContext
+    Private m_Loop As New ApplicationContext
+    Private m_Invoker As Control
     Private m_Bereit As New ManualResetEvent(False)
     Private m_OffeneForms As Integer
 
@@ -27,15 +28,17 @@ Public Class FormManager
     ''' Zeigt ein weiteres Formular in der Nachrichtenschleife dieses Managers.
     ''' </summary>
     Public Sub ShowForm(ByVal frm As Form)
-        m_Context.Post(AddressOf FormAnzeigen, frm)
+        m_Invoker.BeginInvoke(New Action(Of Object)(AddressOf FormAnzeigen), frm)
     End Sub
 
     Private Sub MessageLoop(ByVal frm As Object)
-        m_Context = New WindowsFormsSynchronizationContext()
-        SynchronizationContext.SetSynchronizationContext(m_Context)
+        ' A window of this thread, so that ShowForm reaches the loop.
+        m_Invoker = New Control
+        m_Invoker.CreateControl()
         m_Bereit.Set()
         FormAnzeigen(frm)
-        Application.Run()
+        Application.Run(m_Loop)
+        m_Invoker.Dispose()
         RaiseEvent MessageLoopExit()
     End Sub
 
@@ -48,7 +51,11 @@ Public Class FormManager
 
     Private Sub Form_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
         m_OffeneForms -= 1
-        If m_OffeneForms = 0 Then Application.ExitThread()
+        ' The last form ends the loop while its window, which belongs to this thread, still exists.
+        If m_OffeneForms = 0 Then
+            m_Loop.MainForm = DirectCast(sender, Form)
+            m_Loop.ExitThread()
+        End If
     End Sub
 
 End Class

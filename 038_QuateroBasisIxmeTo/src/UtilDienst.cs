@@ -173,20 +173,12 @@ namespace Quatero.Basis.IxmeTo
 
 
         /// <summary>
-        /// Reads the whole keyboard state, 256 virtual-key entries, and checks VK_SHIFT (0x10).
+        /// Whether a Shift key is held down now (read through the framework, which also runs where
+        /// user32's keyboard state can't be had).
         /// </summary>
         public static bool IsShiftPressed()
         {
-            byte[] keys = new byte[256];
-            UtilDienst.GetKeyboardState(keys);
-            byte b = keys[0x10];
-            // The high bit 0x80 means pressed and the low bit is the toggle state, so both 0x80
-            // and 0x81 count as pressed.
-            if (b == 0x80 || b == 0x81)
-            {
-                return true;
-            }
-            return false;
+            return (Control.ModifierKeys & Keys.Shift) == Keys.Shift;
         }
 
 

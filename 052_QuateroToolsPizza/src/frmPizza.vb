@@ -137,7 +137,7 @@ Public Class frmPizza
                     lblPreisLeute3.Text = Format((CDbl(txtPreis6.Text) / CDbl(txtLeute3.Text)), "##,##0.00 €")
             End Select
         Catch ex As Exception
-            EvrovanMsgBox.Show("Keine gültige eingabe!", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Keine gültige eingabe!", EvrovanMsgBoxStyle.ButtonOKOnly)
         End Try
     End Sub
 

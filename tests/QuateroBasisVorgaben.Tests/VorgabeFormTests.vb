@@ -63,7 +63,7 @@ Public Class VorgabeFensterTests
         End Function
     End Class
 
-    <Fact(Skip:="VorgabeMainForm's Load (UtilFormCore.RestoreWindow) calls UtilDienst.IsShiftPressed, which calls user32 GetKeyboardState: not under Mono")>
+    <Fact>
     Public Sub Fenster_ZeigtSeiteDesKnotens_OhneRechtKeinFenster()
         Dim rechte As New Rechte
         VorgabeApp.ZugriffRecht = rechte

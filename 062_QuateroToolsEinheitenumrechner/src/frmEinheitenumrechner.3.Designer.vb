@@ -1,4 +1,0 @@
-Partial Class frmEinheitenumrechner
-    Inherits Quatero.Basis.Forms.EvrovanForm
-
-End Class
