@@ -9,11 +9,11 @@ Imports BelleTra.Artikel
 Imports BelleTra.Artikel.Allgemein
 Imports BelleTra.Artikel.Daten
 Imports BelleTra.Artikel.Tools
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Registry
-Imports Belletra.Basis.WPF.BelletraWCFCommunication
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Registry
+Imports Quatero.Basis.WPF.EvrovanWCFCommunication
 
 ''' <summary>
 ''' The three GUIDs in ClassId, InterfaceId and EventsId fix the COM identity that the database

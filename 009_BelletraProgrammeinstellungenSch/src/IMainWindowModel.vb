@@ -1,4 +1,4 @@
-Imports Belletra.Basis.Vorgaben
+Imports Quatero.Basis.Vorgaben
 
 Public Interface IMainWindowModel
     ReadOnly Property CurrentVorgabeDefinitionen As VorgabeDefinitionCollection

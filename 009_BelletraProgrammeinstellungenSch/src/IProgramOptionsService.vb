@@ -1,5 +1,5 @@
 Imports System.ServiceModel
-Imports Belletra.Basis.WPF.BelletraWCFCommunication
+Imports Quatero.Basis.WPF.EvrovanWCFCommunication
 
 ''' <summary>
 ''' The callback contract needs a duplex, sessionful binding. SessionMode.Required rejects bindings

@@ -1,5 +1,5 @@
-Imports Belletra.Basis.Registry
-Imports Belletra.Basis.Vorgaben
+Imports Quatero.Basis.Registry
+Imports Quatero.Basis.Vorgaben
 
 Public Interface IVorgabeWpfControl
     Property VorgabeTyp As VorgabeType

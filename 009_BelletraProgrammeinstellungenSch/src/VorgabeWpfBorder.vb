@@ -2,10 +2,10 @@ Imports System.Windows.Controls
 Imports System.Windows.Media
 Imports System.Windows
 Imports System.ComponentModel
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis.Registry
 Imports Belletra.Basis.Variables
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Vorgaben
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Vorgaben
 Imports System.Windows.Input
 Imports System.Runtime.CompilerServices
 ''' <summary>

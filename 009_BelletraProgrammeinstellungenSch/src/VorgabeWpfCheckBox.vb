@@ -1,8 +1,8 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis
+Imports Quatero.Basis.Registry
 Imports Belletra.Basis.Variables
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Vorgaben
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Vorgaben
 Imports System.Windows.Controls
 Imports System.ComponentModel
 Imports System.Windows.Media
@@ -15,7 +15,7 @@ Imports System.Runtime.CompilerServices
 ''' program-wide settings, or the registry.
 ''' </summary>
 Public Class VorgabeWpfCheckBox
-    Inherits WPF.BelletraCheckBox
+    Inherits WPF.EvrovanCheckBox
     Implements IVorgabeWpfControl
 
     Private _DefaultBorder As Brush

@@ -1,15 +1,15 @@
 Imports System.Windows
-Imports Belletra.Basis.WPF
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis.WPF
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.Registry
 
 
 ''' <summary>
 '''  WPF ColorPicker mit integrierter Schnittstelle für die Vorgabe-Logik
 ''' </summary>
 Public Class VorgabeWpfColorPicker
-    Inherits BelletraColorPicker
+    Inherits EvrovanColorPicker
     Implements IVorgabeWpfControl
 
     ''' <summary>
@@ -49,7 +49,7 @@ Public Class VorgabeWpfColorPicker
     ''' </summary>
     Public Sub LoadVorgabewert(MouseEnterEvent As Input.MouseEventHandler, MouseLeaveEvent As Input.MouseEventHandler) Implements IVorgabeWpfControl.LoadVorgabewert
         If IsStringLeer(VorgabeKey) = False Then
-            Dim VorgabeDefinition = Belletra.Basis.Vorgaben.VorgabeDefinition.GetDefinition(VorgabeKey, VorgabeTyp, VorgabeRegistrySection)
+            Dim VorgabeDefinition = Quatero.Basis.Vorgaben.VorgabeDefinition.GetDefinition(VorgabeKey, VorgabeTyp, VorgabeRegistrySection)
 
             ' Only Nothing is replaced by the definition's values. An empty string set on the
             ' control is kept as its default.

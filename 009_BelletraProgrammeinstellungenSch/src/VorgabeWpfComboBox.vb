@@ -1,8 +1,8 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis
+Imports Quatero.Basis.Registry
 Imports Belletra.Basis.Variables
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.Datentypen
 Imports System.Windows.Controls
 Imports System.Windows
 Imports System.Windows.Input
@@ -13,7 +13,7 @@ Imports System.Runtime.CompilerServices
 ''' the displayed Text or the SelectedValue.
 ''' </summary>
 Public Class VorgabeWpfComboBox
-    Inherits WPF.BelletraComboBox
+    Inherits WPF.EvrovanComboBox
     Implements IVorgabeWpfControl
 
     Public Property VorgabeLoadAndSaveValues As Boolean = True

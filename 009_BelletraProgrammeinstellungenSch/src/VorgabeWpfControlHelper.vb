@@ -1,5 +1,5 @@
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.Datentypen
 
 ''' <summary>
 ''' Hilfsklasse für die Implementierung der Vorgabe-Schnittstelle auf WPF-Benutzerelement

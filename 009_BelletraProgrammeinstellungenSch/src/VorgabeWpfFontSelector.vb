@@ -1,15 +1,15 @@
 Imports System.Windows
-Imports Belletra.Basis.Registry
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.Registry
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.WPF
 
 ''' <summary>
 ''' Font picker that loads and saves three values (name, size and style), each under its own key. It
 ''' uses these keys instead of the single VorgabeKey.
 ''' </summary>
 Public Class VorgabeWpfFontSelector
-    Inherits BelletraFontSelector
+    Inherits EvrovanFontSelector
     Implements IVorgabeWpfControl
 
     Public Property VorgabeRegistrySection As RegistrySection Implements IVorgabeWpfControl.VorgabeRegistrySection

@@ -1,9 +1,9 @@
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 ''' <summary>
 ''' Option placed inside VorgabeWpfRadioButtonsGroup. It adds nothing to the base class.
 ''' </summary>
 Public Class VorgabeWpfRadioButton
-    Inherits WPF.BelletraRadioButton
+    Inherits WPF.EvrovanRadioButton
 
 End Class

@@ -1,8 +1,8 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis
+Imports Quatero.Basis.Registry
 Imports Belletra.Basis.Variables
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.Datentypen
 Imports System.Windows
 Imports System.Windows.Input
 Imports System.Runtime.CompilerServices
@@ -12,7 +12,7 @@ Imports System.Runtime.CompilerServices
 ''' written through the integer variants.
 ''' </summary>
 Public Class VorgabeWpfRadioButtonsGroup
-    Inherits WPF.BelletraGroupBox
+    Inherits WPF.EvrovanGroupBox
     Implements IVorgabeWpfControl
 
     Public Property VorgabeDefaultValue As String Implements IVorgabeWpfControl.VorgabeDefaultValue
@@ -50,9 +50,9 @@ Public Class VorgabeWpfRadioButtonsGroup
             ' There is no VorgabeLoadAndSaveValues switch here. With a key present, the selection
             ' is always replaced by the stored value.
             If VorgabeTyp = VorgabeType.Vorgabe Then
-                BelletraSelectedRadioButtonsValue = VorgabeStr.GetVorgabewert(VorgabeKey, VorgabeDefaultValue)
+                EvrovanSelectedRadioButtonsValue = VorgabeStr.GetVorgabewert(VorgabeKey, VorgabeDefaultValue)
             Else
-                BelletraSelectedRadioButtonsValue = RegistryStr.GetSetting(VorgabeRegistrySection, VorgabeKey, VorgabeDefaultValue)
+                EvrovanSelectedRadioButtonsValue = RegistryStr.GetSetting(VorgabeRegistrySection, VorgabeKey, VorgabeDefaultValue)
             End If
         End If
 
@@ -65,9 +65,9 @@ Public Class VorgabeWpfRadioButtonsGroup
             If VorgabeTyp = VorgabeType.Vorgabe Then
                 ' Only Vorgabe goes to stored defaults. All other types, including Programm, go to
                 ' the registry.
-                VorgabeInt.SaveVorgabewert(VorgabeKey, BelletraSelectedRadioButtonsValue, VorgabeDefaultValue)
+                VorgabeInt.SaveVorgabewert(VorgabeKey, EvrovanSelectedRadioButtonsValue, VorgabeDefaultValue)
             Else
-                RegistryInt.SaveSetting(VorgabeRegistrySection, VorgabeKey, BelletraSelectedRadioButtonsValue, VorgabeDefaultValue)
+                RegistryInt.SaveSetting(VorgabeRegistrySection, VorgabeKey, EvrovanSelectedRadioButtonsValue, VorgabeDefaultValue)
             End If
 
         End If

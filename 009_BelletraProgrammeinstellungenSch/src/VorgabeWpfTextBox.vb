@@ -1,8 +1,8 @@
 Imports System.Windows
-Imports Belletra.Basis.WPF
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis.WPF
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.Registry
 Imports Belletra.Basis.Variables
 
 
@@ -10,7 +10,7 @@ Imports Belletra.Basis.Variables
 ''' WPF Textbox mit integrierter Schnittstelle für die Vorgabe-Logik
 ''' </summary>
 Public Class VorgabeWpfTextBox
-    Inherits BelletraTextBox
+    Inherits EvrovanTextBox
     Implements IVorgabeWpfControl
 
     ''' <summary>

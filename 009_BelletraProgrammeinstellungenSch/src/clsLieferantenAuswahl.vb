@@ -1,11 +1,11 @@
 Imports Belletra.Basis.tblAdressen
 Imports Belletra.Basis.tblAdressenTableAdapters
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 Public Class clsLieferantenAuswahl
     Inherits ViewModelNotifyPropertyChanged
     Public Class AdressenObjekt
-        Inherits BelletraUIModelBase
+        Inherits EvrovanUIModelBase
         Public Property Nummer As Integer
         Public Property SuchName As String
     End Class
@@ -32,7 +32,7 @@ Public Class clsLieferantenAuswahl
         GetAdressenByGruppe = AdressenAuswahlList
     End Function
     Public Class AdressenAuswahlUIModelCollection
-        Inherits BelletraUIModelBaseObservableCollection(Of AdressenObjekt)
+        Inherits EvrovanUIModelBaseObservableCollection(Of AdressenObjekt)
 
     End Class
     Private _AdressenAuswahlList As IEnumerable

@@ -1,8 +1,8 @@
 Imports Belletra.Programmeinstellungen.Schnittstellen
 Imports System.Data.SqlClient
 
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
 Imports System.Windows.Threading
 
 Public Class AbteilungenView

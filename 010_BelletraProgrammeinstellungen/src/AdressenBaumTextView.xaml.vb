@@ -1,6 +1,6 @@
 Imports System.Windows
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Forms
 Imports Belletra.Programmeinstellungen.Schnittstellen
 Public Class AdressenBaumTextView
     Inherits VorgabeViewControl

@@ -1,5 +1,5 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
 Imports Belletra.Basis.Variables
 
 Public Class AdressenView

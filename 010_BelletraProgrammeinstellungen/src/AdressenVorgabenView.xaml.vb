@@ -1,5 +1,5 @@
 Imports System.Windows
-Imports Belletra.Basis
+Imports Quatero.Basis
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 

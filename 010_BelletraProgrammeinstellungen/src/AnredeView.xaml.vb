@@ -2,13 +2,13 @@ Imports System.ComponentModel
 Imports System.Windows.Controls
 Imports System.Windows.Controls.Primitives
 Imports System.Windows.Input
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 Imports BelleTra.Adressen.Allgemein
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 Imports Belletra.Adressen
-Imports Belletra.Basis
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis
+Imports Quatero.Basis.Forms
 Public Class AnredeView
     Inherits VorgabeViewControl
 
@@ -76,7 +76,7 @@ Public Class AnredeViewModel
 		For Each dr In dtAnredenTable.Rows
 
 			Dim objAnrede As New AnredeUIModel
-			objAnrede.BelletraUIModelList = dstTemp
+			objAnrede.EvrovanUIModelList = dstTemp
 			objAnrede.Anrede = dr.Anrede
 			objAnrede.AnredeID = dr.AnredeID
 
@@ -142,7 +142,7 @@ Public Class AnredeViewModel
 	Public ReadOnly Property CmdRemove As ICommand
 		Get
 			If (_CmdRemove Is Nothing) Then
-				_CmdRemove = New UiDelegateCommand(Sub(x) DoRemove(DirectCast(x, BelletraDataGrid)))
+				_CmdRemove = New UiDelegateCommand(Sub(x) DoRemove(DirectCast(x, EvrovanDataGrid)))
 			End If
 
 			Return _CmdRemove
@@ -195,14 +195,14 @@ Public Class AnredeViewModel
 		ListSelectedItem = newItem
 	End Sub
 
-	Private Sub DoRemove(ByVal currentDataGrid As BelletraDataGrid)
+	Private Sub DoRemove(ByVal currentDataGrid As EvrovanDataGrid)
 		If ListSelectedItem Is Nothing Then
 			MsgBox("Sie müssen eine Anrede auswählen!", MsgBoxStyle.Information, "Belletra Programmeinstellungen - Hinweis")
 			Exit Sub
 		End If
 
 		' No is the default button, so Enter alone does not delete.
-		If BelletraMsgBox.Show("Soll die Anrede wirklich gelöscht werden?", BelletraMsgBoxStyle.vbYesNo Or BelletraMsgBoxStyle.vbDefaultButton2, "Löschen", "Nicht löschen", "ProgEinstellungen", "AnredeLöschen", "Anrede löschen Frage") = BelletraMsgBoxResult.vbYes Then
+		If EvrovanMsgBox.Show("Soll die Anrede wirklich gelöscht werden?", EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.DefaultButtonNo, "Löschen", "Nicht löschen", "ProgEinstellungen", "AnredeLöschen", "Anrede löschen Frage") = EvrovanMsgBoxResult.EvrovanYes Then
 			AnredeListe.Remove(ListSelectedItem)
 
 			If currentDataGrid IsNot Nothing Then
@@ -213,7 +213,7 @@ Public Class AnredeViewModel
 End Class
 
 Public Class AnredeUIModelCollection
-	Inherits BelletraUIModelBaseObservableCollection(Of AnredeUIModel)
+	Inherits EvrovanUIModelBaseObservableCollection(Of AnredeUIModel)
 
 	Public Sub New()
 		MyBase.New()
@@ -242,7 +242,7 @@ Public Class AnredeUIModelCollection
 End Class
 
 Public Class AnredeUIModel
-	Inherits BelletraUIModelBase
+	Inherits EvrovanUIModelBase
 
 	Public Sub New()
 		MyBase.New()
@@ -250,7 +250,7 @@ Public Class AnredeUIModel
 
 
 	Private _Anrede As String
-	<BelletraUIModel(DataField:="Anrede", MaxStringLength:=30)>
+	<EvrovanUIModel(DataField:="Anrede", MaxStringLength:=30)>
 	Public Property Anrede As String
 		Get
 			Return _Anrede
@@ -263,7 +263,7 @@ Public Class AnredeUIModel
 	End Property
 
 	Private _AnredeID As Integer
-	<BelletraUIModel(DataField:="AnredeID", PrimaryKey:=True, UniqueField:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
+	<EvrovanUIModel(DataField:="AnredeID", PrimaryKey:=True, UniqueField:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
 	Public Property AnredeID As Integer
 		Get
 			Return _AnredeID

@@ -1,5 +1,5 @@
 Imports System.Windows
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 ''' <summary>
 ''' Interaktionslogik für Application.xaml
@@ -11,7 +11,7 @@ Partial Public Class Application
     ''' One manager instance handles both events wired in Application.xaml: startup and exceptions
     ''' left unhandled on the UI dispatcher.
     ''' </summary>
-    Private BelletraAppErrorManager As New BelletraApplicationErrorManager
+    Private BelletraAppErrorManager As New EvrovanApplicationErrorManager
 
     Private Sub Application_Startup(ByVal sender As Object, ByVal e As StartupEventArgs)
         BelletraAppErrorManager.HandleApplication_Startup(sender, e)

@@ -1,7 +1,7 @@
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 Public Class ArtikelAuswertungAuswahlUIModelCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of ArtikelAuswertungAuswahlObjekt)
+    Inherits EvrovanUIModelBaseObservableCollection(Of ArtikelAuswertungAuswahlObjekt)
 
 End Class
 
@@ -10,7 +10,7 @@ End Class
 ''' unlike ArtikelAuswertungUIModel.
 ''' </summary>
 Public Class ArtikelAuswertungAuswahlObjekt
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
     Public Property Artikelident As Long
     Public Property isGutschein As Boolean

@@ -1,5 +1,5 @@
 Imports System.Windows
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 ''' <summary>
 ''' One evaluation definition of an article. The Typ and isGutschein setters reject values that
@@ -7,7 +7,7 @@ Imports Belletra.Basis.WPF
 ''' </summary>
 Public Class ArtikelAuswertungUIModel
 
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
     Private _ID As Integer
     Private _ArtikelID As Integer
@@ -26,11 +26,11 @@ Public Class ArtikelAuswertungUIModel
     ''' </summary>
     Public ReadOnly Property ParentList As ArtikelAuswertungUIModelCollection
         Get
-            Return CType(Me.BelletraUIModelList, ArtikelAuswertungUIModelCollection)
+            Return CType(Me.EvrovanUIModelList, ArtikelAuswertungUIModelCollection)
         End Get
     End Property
 
-    <BelletraUIModel(DataField:="GutscheinAnbieter", NullAllowed:=False)>
+    <EvrovanUIModel(DataField:="GutscheinAnbieter", NullAllowed:=False)>
     Public Property GutscheinAnbieter As Byte
         Get
             Return _GutscheinAnbieter
@@ -40,7 +40,7 @@ Public Class ArtikelAuswertungUIModel
         End Set
     End Property
 
-    <BelletraUIModel(datafield:="VollständigEinlösen")>
+    <EvrovanUIModel(datafield:="VollständigEinlösen")>
     Public Property VollständigEinlösen As Boolean
         Get
             Return _VollständigEinlösen
@@ -50,7 +50,7 @@ Public Class ArtikelAuswertungUIModel
         End Set
     End Property
 
-    <BelletraUIModel(DataField:="AufladenMöglich")>
+    <EvrovanUIModel(DataField:="AufladenMöglich")>
     Public Property AufladenMöglich As Boolean
         Get
             Return _isAufladenMöglich
@@ -60,7 +60,7 @@ Public Class ArtikelAuswertungUIModel
         End Set
     End Property
 
-    <BelletraUIModel(datafield:="Automatik_Konto")>
+    <EvrovanUIModel(datafield:="Automatik_Konto")>
     Public Property Automatik_Konto As Boolean
         Get
             Return _isAutomatikKonto
@@ -74,7 +74,7 @@ Public Class ArtikelAuswertungUIModel
     ''' The conflict checks treat rows with equal ID as the same row, so unsaved rows that share an
     ''' ID are not checked against each other.
     ''' </summary>
-    <BelletraUIModel(datafield:="ID", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
+    <EvrovanUIModel(datafield:="ID", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
     Public Property ID As Integer
         Get
             Return _ID
@@ -84,7 +84,7 @@ Public Class ArtikelAuswertungUIModel
         End Set
     End Property
 
-    <BelletraUIModel(DataField:="ArtikelID", NullAllowed:=False)>
+    <EvrovanUIModel(DataField:="ArtikelID", NullAllowed:=False)>
     Public Property ArtikelID() As Integer
         Get
             Return _ArtikelID
@@ -94,7 +94,7 @@ Public Class ArtikelAuswertungUIModel
         End Set
     End Property
 
-    <BelletraUIModel(DataField:="Typ", MaxStringLength:=40)>
+    <EvrovanUIModel(DataField:="Typ", MaxStringLength:=40)>
     Public Property Typ As String
         Get
             Return _Typ
@@ -106,7 +106,7 @@ Public Class ArtikelAuswertungUIModel
                         ' Each comparison parses as (a = b) = True/False. This matches another row
                         ' (different ID) of the same article that already has the target Typ.
                         If Def.ID = ID = False AndAlso Def.ArtikelID = ArtikelID = True AndAlso Def.Typ = value = True Then
-                            BelletraWpfMsgBox.ShowOK("Sie können den Typ nicht ändern, da der Zieltyp für diesen Artikel bereits vorhanden ist")
+                            EvrovanWpfMsgBox.ShowOK("Sie können den Typ nicht ändern, da der Zieltyp für diesen Artikel bereits vorhanden ist")
                             ' _Typ was never changed. The write-back is queued to run after this
                             ' setter returns.
                             Application.Current.Dispatcher.BeginInvoke(Sub() SetAndNotify(_Typ, _Typ, Function() Typ))
@@ -119,7 +119,7 @@ Public Class ArtikelAuswertungUIModel
         End Set
     End Property
 
-    <BelletraUIModel(DataField:="KontoNummer", MaxStringLength:=40)>
+    <EvrovanUIModel(DataField:="KontoNummer", MaxStringLength:=40)>
     Public Property KontoNummer As String
         Get
             Return _KontoNummer
@@ -129,7 +129,7 @@ Public Class ArtikelAuswertungUIModel
         End Set
     End Property
 
-    <BelletraUIModel(datafield:="Gutschein")>
+    <EvrovanUIModel(datafield:="Gutschein")>
     Public Property isGutschein As Boolean
         Get
             Return _isGutschein
@@ -144,14 +144,14 @@ Public Class ArtikelAuswertungUIModel
                         If Me.ParentList.Count > 0 Then
                             For Each auswahl As ArtikelAuswertungUIModel In Me.ParentList
                                 If auswahl.ID = ID = False AndAlso auswahl.isGutschein = True AndAlso auswahl.ArtikelID = ArtikelID = True Then
-                                    BelletraWpfMsgBox.ShowOK("Sie können diesen Artikel nicht als Gutschein definieren, weil der selbe Artikel bereits als Einnahme definiert ist.")
+                                    EvrovanWpfMsgBox.ShowOK("Sie können diesen Artikel nicht als Gutschein definieren, weil der selbe Artikel bereits als Einnahme definiert ist.")
                                     Application.Current.Dispatcher.BeginInvoke(Sub() SetAndNotify(_isGutschein, _isGutschein, Function() isGutschein))
                                     Exit Property
                                 End If
                             Next
                         End If
                     ElseIf Typ = 0 And value = True Then
-                        BelletraWpfMsgBox.ShowOK("Einnahmen können nicht als Gutschein verwendet werden.")
+                        EvrovanWpfMsgBox.ShowOK("Einnahmen können nicht als Gutschein verwendet werden.")
                         Application.Current.Dispatcher.BeginInvoke(Sub() SetAndNotify(_isGutschein, _isGutschein, Function() isGutschein))
                         Exit Property
                     End If

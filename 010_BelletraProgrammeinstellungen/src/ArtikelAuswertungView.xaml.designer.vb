@@ -11,7 +11,7 @@ Partial Public Class ArtikelAuswertungView
     '''<remarks>
     '''Automatisch durch einen Generator des Typs Schreibgeschütztes Feld generiert.
     '''</remarks>
-    Friend WithEvents grdArtikelAuswertung As Global.Belletra.Basis.WPF.BelletraDataGrid
+    Friend WithEvents grdArtikelAuswertung As Global.Quatero.Basis.WPF.EvrovanDataGrid
     
     '''<summary>
     '''btnHinzufügen-Steuerelement.

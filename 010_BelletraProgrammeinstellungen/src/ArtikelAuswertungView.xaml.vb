@@ -1,9 +1,9 @@
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis
 Imports Belletra.Programmeinstellungen.Schnittstellen
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports System.ComponentModel
 Imports System.Windows.Controls
 Imports System.Windows.Input
@@ -109,7 +109,7 @@ Public Class ArtikelAuswertungViewModel
         For Each objArtikelAuswertungRow As Kasse_ArtikelFuerAbschluss.Kasse_ArtikelFuerAbschlussRow In dtArtikelAuswertungTable.Rows
             Dim objUiModel As New ArtikelAuswertungUIModel
             With objUiModel
-                .BelletraUIModelList = objArtikelAuswertungListe
+                .EvrovanUIModelList = objArtikelAuswertungListe
                 .ID = objArtikelAuswertungRow.ID
                 .ArtikelID = objArtikelAuswertungRow.ArtikelID
                 .isGutschein = objArtikelAuswertungRow.Gutschein
@@ -174,7 +174,7 @@ Public Class ArtikelAuswertungViewModel
     Private Sub InsertNewArtikel(ByVal Artikelident As Int64)
         Dim objNewArtikelAuswertungUIModel As New ArtikelAuswertungUIModel
         With objNewArtikelAuswertungUIModel
-            .BelletraUIModelList = ArtikelAuswertungListe
+            .EvrovanUIModelList = ArtikelAuswertungListe
             .ArtikelID = Artikelident
         End With
 
@@ -240,7 +240,7 @@ Public Class ArtikelAuswertungViewModel
     ''' dataField must be a column name of Kasse_ArtikelFuerAbschluss, because the value is written
     ''' into the row under that name. Only the changed row is sent to the database.
     ''' </summary>
-    Private Sub OnItemChanged(ByVal itemChanged As ArtikelAuswertungUIModel, ByVal keys As BelletraUIModelBase.PrimaryKeyPropertyCollection, ByVal dataField As String, ByVal value As Object)
+    Private Sub OnItemChanged(ByVal itemChanged As ArtikelAuswertungUIModel, ByVal keys As EvrovanUIModelBase.PrimaryKeyPropertyCollection, ByVal dataField As String, ByVal value As Object)
         Try
             Dim objChangedAuswertung As Kasse_ArtikelFuerAbschluss.Kasse_ArtikelFuerAbschlussRow = dtArtikelAuswertungTable.FindByID(itemChanged.ID)
             If Not objChangedAuswertung Is Nothing Then
@@ -294,22 +294,22 @@ Public Class ArtikelAuswertungViewModel
         End Get
     End Property
 
-    Private Sub Remove(currentDataGrid As BelletraDataGrid)
+    Private Sub Remove(currentDataGrid As EvrovanDataGrid)
         ' A removal needs a non-empty list and a selected grid row. The entry is taken by
         ' SelectedIndex, so the grid order must match the list order.
         If Me.ArtikelAuswertungListe Is Nothing OrElse Me.ArtikelAuswertungListe.Count = 0 Or currentDataGrid.SelectedIndex < 0 Then
             MsgBox("Sie müssen ein Datensatz auswählen!", MsgBoxStyle.Information, "Belletra Programmeinstellungen - Hinweis")
         Else
-            Dim RemoveAuswertung As BelletraMsgBoxResult
-            RemoveAuswertung = BelletraMsgBox.Show("Soll der Artikel aus der Liste gelöscht werden?",
-                                  BelletraMsgBoxStyle.YesNo + BelletraMsgBoxStyle.Question + BelletraMsgBoxStyle.DefaultButton2,
+            Dim RemoveAuswertung As EvrovanMsgBoxResult
+            RemoveAuswertung = EvrovanMsgBox.Show("Soll der Artikel aus der Liste gelöscht werden?",
+                                  EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.PictureInformation + EvrovanMsgBoxStyle.DefaultButtonNo,
                                   "Löschen",
                                   "Nicht löschen",
                                   "ProgEinstellungen",
                                   "Löschen",
                                   "Artikel Auswertung löschen Frage")
 
-            If RemoveAuswertung = BelletraMsgBoxResult.Yes Then
+            If RemoveAuswertung = EvrovanMsgBoxResult.EvrovanYes Then
                 Me.ArtikelAuswertungListe.Remove(Me.ArtikelAuswertungListe(currentDataGrid.SelectedIndex))
                 If currentDataGrid IsNot Nothing Then
                     currentDataGrid.CommitAndRefresh()
@@ -333,7 +333,7 @@ Public Class ArtikelAuswertungViewModel
     ''' the search returns nothing or an ArtikelIdent of 0 or less, nothing is added, but the grid
     ''' is still refreshed.
     ''' </summary>
-    Private Sub AddLieferant(ByVal currentDataGrid As BelletraDataGrid)
+    Private Sub AddLieferant(ByVal currentDataGrid As EvrovanDataGrid)
 
         If Me.ArtikelAuswertungListe Is Nothing Then Me.ArtikelAuswertungListe = New ArtikelAuswertungUIModelCollection
 
@@ -346,7 +346,7 @@ Public Class ArtikelAuswertungViewModel
         Dim isAusgabe As Boolean = False
 
         With objNewArtikelAuswertung
-            .BelletraUIModelList = ArtikelAuswertungListe
+            .EvrovanUIModelList = ArtikelAuswertungListe
 
 
             If Not selArtikel Is Nothing AndAlso selArtikel.ArtikelIdent > 0 Then
@@ -369,7 +369,7 @@ Public Class ArtikelAuswertungViewModel
                 If isEinnahme = True AndAlso isAusgabe = True Then
                     'Beide vorhanden
                     'Nicht Hinzufügen
-                    BelletraWpfMsgBox.ShowOK("Sie können den gleichen Artikel nicht nochmal anlegen, da dieser bereits als Einnahme und Ausgabe verwendet wird.")
+                    EvrovanWpfMsgBox.ShowOK("Sie können den gleichen Artikel nicht nochmal anlegen, da dieser bereits als Einnahme und Ausgabe verwendet wird.")
                     Return
                 Else
                     If isEinnahme = False AndAlso isAusgabe = True Then .Typ = Kasse_Aussischt_Datentypen.Einnahme
@@ -399,7 +399,7 @@ Public Class ArtikelAuswertungViewModel
 End Class
 
 Public Class ArtikelAuswertungUIModelCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of ArtikelAuswertungUIModel)
+    Inherits EvrovanUIModelBaseObservableCollection(Of ArtikelAuswertungUIModel)
 
     Public Sub New()
         MyBase.New()

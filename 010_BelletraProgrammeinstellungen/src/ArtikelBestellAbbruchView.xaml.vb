@@ -1,5 +1,5 @@
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 ''' <summary>

@@ -3,11 +3,11 @@ Imports System.Windows.Media
 Imports Belletra.Adressen.Allgemein
 Imports Belletra.Artikel.Allgemein.Enumerations
 Imports Belletra.Artikel.Allgemein.Extensions.StringExtensions
-Imports Belletra.Basis.Interfaces
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis.Interfaces
+Imports Quatero.Basis.Registry
 Imports Belletra.Basis.Variables.GlobalVar
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.WPF
 Imports Belletra.Kasse.Daten
 Imports Belletra.POS.FiskalyConnector
 Imports Belletra.Programmeinstellungen.Schnittstellen

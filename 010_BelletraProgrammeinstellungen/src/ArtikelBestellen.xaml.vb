@@ -15,9 +15,9 @@ Public Class ArtikelBestellen
             Dim artikelbestellen As ArtikelBestellenViewModel = TryCast(DataContext, ArtikelBestellenViewModel)
             If artikelbestellen IsNot Nothing Then
                 If artikelbestellen.BelbetixNichtAlsDefault Then
-                    Call Basis.Vorgaben.Vorgabe.SaveVorgabewert("IgnDefLiefVorschl", CStr(Basis.Variables.GlobalVar.KOE_AdressNr))
+                    Call Quatero.Basis.Vorgaben.Vorgabe.SaveVorgabewert("IgnDefLiefVorschl", CStr(Basis.Variables.GlobalVar.KOE_AdressNr))
                 Else
-                    Call Basis.Vorgaben.Vorgabe.SaveVorgabewert("IgnDefLiefVorschl", CStr(0))
+                    Call Quatero.Basis.Vorgaben.Vorgabe.SaveVorgabewert("IgnDefLiefVorschl", CStr(0))
                 End If
             End If
 
@@ -41,7 +41,7 @@ Public Class ArtikelBestellen
 End Class
 
 Public Class ArtikelBestellenViewModel
-    Inherits Basis.WPF.ViewModelNotifyPropertyChanged
+    Inherits Quatero.Basis.WPF.ViewModelNotifyPropertyChanged
 
     ''' <summary>
     ''' True until the view's Loaded handler sets it to False. While True, CheckInBestellstapel
@@ -59,8 +59,8 @@ Public Class ArtikelBestellenViewModel
             If CheckInBestellstapel = value Then Exit Property
 
             If Not Loading Then
-                If Basis.Forms.BelletraMsgBox.Show("Soll dieser Wert wirklich geändert werden?", Basis.Forms.BelletraMsgBoxStyle.Frage,
-                                                  "Wert ändern", "Wert nicht ändern", "ArtikelErweitertView", "Wert ändern") = Basis.Forms.BelletraMsgBoxResult.Ja Then
+                If Quatero.Basis.Forms.EvrovanMsgBox.Show("Soll dieser Wert wirklich geändert werden?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.PictureInformation,
+                                                  "Wert ändern", "Wert nicht ändern", "ArtikelErweitertView", "Wert ändern") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
                     SetAndNotify(_CheckInBestellstapel, value, Function() CheckInBestellstapel)
                 Else
                     ' On refusal the field keeps its old value. The notification is queued on the

@@ -1,6 +1,6 @@
 Imports System.Windows
-Imports Belletra.Basis
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.WPF
 
 
 Public Class ArtikelErweitertView
@@ -20,13 +20,13 @@ Public Class ArtikelErweitertView
 
     Private Sub cmdWarengruppeZuordnen_Click(sender As Object, e As RoutedEventArgs) Handles cmdWarengruppeZuordnen.Click
         ' SetBusyState comes before the following calls, which run synchronously.
-        WPF.BelletraUIWaitService.SetBusyState()
+        WPF.EvrovanUIWaitService.SetBusyState()
 
         ' The chosen systematics is stored before the two calls. Global variables are
         ' re-initialised before WarGr_SystematikFestlegen runs.
         cmbWarGrSystem.SaveVorgabewert()
 
-        Dim objBelletraAccessWpfAufruf As New BelletraWpfAccessAufruf()
+        Dim objBelletraAccessWpfAufruf As New EvrovanWpfAccessAufruf()
         ' All 30 argument slots receive the same string, in this call and in the two below.
         objBelletraAccessWpfAufruf.RunFunctionWithArgs("COM_ReInitGlobalVar", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚",
                                            "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚",
@@ -40,9 +40,9 @@ Public Class ArtikelErweitertView
     ''' This backs up all stock levels and, per the tooltip, belongs before an inventory transfer.
     ''' </summary>
     Private Sub cmdLagerbeständeSichern_Click(sender As Object, e As RoutedEventArgs) Handles cmdLagerbeständeSichern.Click
-        WPF.BelletraUIWaitService.SetBusyState()
+        WPF.EvrovanUIWaitService.SetBusyState()
 
-        Dim objBelletraAccessWpfAufruf As New BelletraWpfAccessAufruf()
+        Dim objBelletraAccessWpfAufruf As New EvrovanWpfAccessAufruf()
         objBelletraAccessWpfAufruf.RunFunctionWithArgs("LagerBeständeSichern", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚",
                                            "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚",
                                            "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚")

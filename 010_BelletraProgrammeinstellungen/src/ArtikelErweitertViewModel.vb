@@ -1,5 +1,5 @@
 Imports System.ComponentModel
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports Belletra.Basis.Variables
 Imports System.Windows
 
@@ -49,7 +49,7 @@ Public Class ArtikelErweitertViewModel
                     ' On Yes the value is stored. Otherwise the field keeps its old value, and the
                     ' queued SetAndNotify with that unchanged value runs after the current binding
                     ' update has finished.
-                    If Basis.Forms.BelletraMsgBox.Show("Soll dieser Wert wirklich geändert werden?", Basis.Forms.BelletraMsgBoxStyle.YesNo, "Wert ändern", "Wert nicht ändern", "ArtikelErweitertView", "Wert ändern") = Basis.Forms.BelletraMsgBoxResult.Yes Then
+                    If Quatero.Basis.Forms.EvrovanMsgBox.Show("Soll dieser Wert wirklich geändert werden?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Wert ändern", "Wert nicht ändern", "ArtikelErweitertView", "Wert ändern") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
                         SetAndNotify(_CheckInBestellstapel, value, Function() CheckInBestellstapel)
                     Else
                         Application.Current.Dispatcher.BeginInvoke(Sub()
@@ -77,7 +77,7 @@ Public Class ArtikelErweitertViewModel
                 If Not value Then
                     ' Here Yes means keep VAT splitting active, so the field keeps its old value.
                     ' Any other answer accepts switching off.
-                    If BelletraWpfMsgBox.Show(String.Empty,
+                    If EvrovanWpfMsgBox.Show(String.Empty,
                                                      String.Empty,
                                                      "Achtung: Sie beabsichtigen die Bundle-Verarbeitung zu unterdrücken.
                                         Diese Vorgabe dürfen nur Auslandskunden deaktivieren. 

@@ -1,12 +1,12 @@
 Imports BelleTra.Artikel.Allgemein
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports BelleTra.Adressen
 
 ''' <summary>
 ''' Only fixes the item type. ItemAdded, ItemDeleted and ItemChanged come from the base collection.
 ''' </summary>
 Public Class Artikel_ELS_FilialenCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of Artikel_ELS_FililalUIModel)
+    Inherits EvrovanUIModelBaseObservableCollection(Of Artikel_ELS_FililalUIModel)
 
 End Class
 
@@ -15,7 +15,7 @@ End Class
 ''' matching the three columns used to find the table row.
 ''' </summary>
 Public Class Artikel_ELS_FililalUIModel
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
     Private dtArtikel_ELS_FilialenTable As Basis.tblArtikel_ELS_Filialen.Artikel_ELS_FilialenDataTable
 
@@ -23,7 +23,7 @@ Public Class Artikel_ELS_FililalUIModel
     ''' <summary>
     ''' Neither null nor an empty string is accepted for the group or the number.
     ''' </summary>
-    <BelletraUIModel(DataField:="AdrGruppe", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
+    <EvrovanUIModel(DataField:="AdrGruppe", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
     Public Property AdrGruppe As Integer
         Get
             Return _AdrGruppe
@@ -36,7 +36,7 @@ Public Class Artikel_ELS_FililalUIModel
     End Property
 
     Private _AdrNummer As Integer
-    <BelletraUIModel(DataField:="AdrNummer", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
+    <EvrovanUIModel(DataField:="AdrNummer", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
     Public Property AdrNummer As Integer
         Get
             Return _AdrNummer
@@ -52,7 +52,7 @@ Public Class Artikel_ELS_FililalUIModel
     ''' Part of the key and limited to 100 characters. A generated path such as C:\LiBraS\DFÜ\17.ELS
     ''' stays well below that limit.
     ''' </summary>
-    <BelletraUIModel(DataField:="ELS_FileName", PrimaryKey:=True, MaxStringLength:=100)>
+    <EvrovanUIModel(DataField:="ELS_FileName", PrimaryKey:=True, MaxStringLength:=100)>
     Public Property ELS_FileName As String
         Get
             Return _ELS_FileName
@@ -67,7 +67,7 @@ Public Class Artikel_ELS_FililalUIModel
     ''' <summary>
     ''' Not part of the key, so changing it never affects how the row is found.
     ''' </summary>
-    <BelletraUIModel(DataField:="Bestell_FileName", MaxStringLength:=100)>
+    <EvrovanUIModel(DataField:="Bestell_FileName", MaxStringLength:=100)>
     Public Property Bestell_FileName As String
         Get
             Return _Bestell_FileName
@@ -79,7 +79,7 @@ Public Class Artikel_ELS_FililalUIModel
     End Property
 
     Private _NeueAdrGruppe1Übermitteln As Boolean
-    <BelletraUIModel(DataField:="NeueAdrGruppe1Übermitteln")>
+    <EvrovanUIModel(DataField:="NeueAdrGruppe1Übermitteln")>
     Public Property NeueAdrGruppe1Übermitteln As Boolean
         Get
             Return _NeueAdrGruppe1Übermitteln
@@ -91,7 +91,7 @@ Public Class Artikel_ELS_FililalUIModel
     End Property
 
     Private _NeueAdrGruppe3Übermitteln As Boolean
-    <BelletraUIModel(DataField:="NeueAdrGruppe3Übermitteln")>
+    <EvrovanUIModel(DataField:="NeueAdrGruppe3Übermitteln")>
     Public Property NeueAdrGruppe3Übermitteln As Boolean
         Get
             Return _NeueAdrGruppe3Übermitteln
@@ -103,7 +103,7 @@ Public Class Artikel_ELS_FililalUIModel
     End Property
 
     Private _NeueAdrGruppe4Übermitteln As Boolean
-    <BelletraUIModel(DataField:="NeueAdrGruppe4Übermitteln")>
+    <EvrovanUIModel(DataField:="NeueAdrGruppe4Übermitteln")>
     Public Property NeueAdrGruppe4Übermitteln As Boolean
         Get
             Return _NeueAdrGruppe4Übermitteln

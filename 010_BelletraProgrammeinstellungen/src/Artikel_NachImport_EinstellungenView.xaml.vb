@@ -1,5 +1,5 @@
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.Registry
 
 Public Class Artikel_NachImport_EinstellungenView
 

@@ -1,6 +1,6 @@
-Imports Belletra.Basis.WPF
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis.WPF
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.Registry
 
 ''' <summary>
 ''' After-import display options. Values come from the registry when GültigkeitSelectedValue is

@@ -1,5 +1,5 @@
-Imports Belletra.Basis.WPF
-Imports Belletra.Basis.Vorgaben
+Imports Quatero.Basis.WPF
+Imports Quatero.Basis.Vorgaben
 Imports Belletra.Basis.Variables
 
 ''' <summary>

@@ -1,6 +1,6 @@
 Imports System.Windows
 Imports System.Windows.Controls
-Imports Belletra.Basis.Vorgaben
+Imports Quatero.Basis.Vorgaben
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 Class AutoDSZugangView

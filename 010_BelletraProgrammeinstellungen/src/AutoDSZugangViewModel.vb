@@ -1,5 +1,5 @@
-Imports Belletra.Basis.WPF
-Imports Belletra.Basis.Vorgaben
+Imports Quatero.Basis.WPF
+Imports Quatero.Basis.Vorgaben
 
 ''' <summary>
 ''' Tests the backup server login and saves the access data. Both commands run the same steps.
@@ -86,7 +86,7 @@ Public Class AutoDSZugangViewModel
     Private Sub SimpleVerbindungsprüfung()
         ' Normalised through UtilString.SlashAnhängen before anything is saved, and written
         ' back to the bound property so the form shows the stored form.
-        Verzeichnis = Basis.Datentypen.UtilString.SlashAnhängen(Verzeichnis)
+        Verzeichnis = Quatero.Basis.Datentypen.UtilString.SlashAnhängen(Verzeichnis)
         Dim ftp As New LibrasFTPDLL.LibrasFTPDLL
         ftp.Hostname(Serveradresse)
         ftp.Username(Benutzername)
@@ -114,7 +114,7 @@ Public Class AutoDSZugangViewModel
     ''' Runs the same test and save as SimpleVerbindungsprüfung.
     ''' </summary>
     Private Sub ComplexConnection()
-        Verzeichnis = Basis.Datentypen.UtilString.SlashAnhängen(Verzeichnis)
+        Verzeichnis = Quatero.Basis.Datentypen.UtilString.SlashAnhängen(Verzeichnis)
         Dim ftp As New LibrasFTPDLL.LibrasFTPDLL
         ftp.Hostname(Serveradresse)
         ftp.Username(Benutzername)

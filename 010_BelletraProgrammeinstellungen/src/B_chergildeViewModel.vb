@@ -1,4 +1,4 @@
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 ''' <summary>
 ''' Holds connection defaults for the book-club service.

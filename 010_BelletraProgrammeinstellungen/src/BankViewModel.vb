@@ -1,7 +1,7 @@
 Imports System.Windows.Input
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.WPF
 
 ''' <summary>
 ''' Loads all bank rows into UI models and mirrors later list edits into the DataTable through
@@ -32,7 +32,7 @@ Public Class BankViewModel
         ' does not raise ItemAdded and does not create duplicate DataRows.
         Dim mBankenList As New BankUIModelCollection
         For Each mBank As Faktura.Daten.Bank.BankRow In dtBankTable
-            Dim NewBank As New BankUIModel With {.BelletraUIModelList = mBankenList, .Row = mBank, .Id = mBank.Id, .Name = mBank.Name, .BLZ = mBank.BLZ, .Konto = mBank.Konto, .Inhaber = mBank.Inhaber}
+            Dim NewBank As New BankUIModel With {.EvrovanUIModelList = mBankenList, .Row = mBank, .Id = mBank.Id, .Name = mBank.Name, .BLZ = mBank.BLZ, .Konto = mBank.Konto, .Inhaber = mBank.Inhaber}
             mBankenList.Add(NewBank)
         Next
 
@@ -74,7 +74,7 @@ Public Class BankViewModel
 
                                             End Sub
 
-        AddHandler mBankenList.ItemChanged, Sub(itemChanged As BankUIModel, keys As BelletraUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
+        AddHandler mBankenList.ItemChanged, Sub(itemChanged As BankUIModel, keys As EvrovanUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
                                                 ' Muss die geänderte Row aus der dataTable finden
                                                 Dim changedItem As Faktura.Daten.Bank.BankRow
 
@@ -122,14 +122,14 @@ Public Class BankViewModel
     ''' <summary>
     ''' currentDataGrid comes from the command parameter and may be Nothing.
     ''' </summary>
-    Private Sub _cmdRemove_execute(currentDataGrid As BelletraDataGrid)
+    Private Sub _cmdRemove_execute(currentDataGrid As EvrovanDataGrid)
         If Me.ListSelectedItem Is Nothing Then
             MsgBox("Sie müssen ein Datensatz auswählen!", MsgBoxStyle.Information, "Belletra Programmeinstellungen - Hinweis")
             Exit Sub
         End If
-        If BelletraMsgBox.Show("Soll die Bank wirklich gelöscht werden?",
-                                          BelletraMsgBoxStyle.YesNo Or BelletraMsgBoxStyle.Question,
-                                          "Löschen", "Nicht löschen", "ProgEinstellungen", "Löschen", "Bank löschen Frage") = BelletraMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Soll die Bank wirklich gelöscht werden?",
+                                          EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.PictureInformation,
+                                          "Löschen", "Nicht löschen", "ProgEinstellungen", "Löschen", "Bank löschen Frage") = EvrovanMsgBoxResult.EvrovanYes Then
             BankenList.Remove(Me.ListSelectedItem)
 
             If currentDataGrid IsNot Nothing Then currentDataGrid.CommitAndRefresh()
@@ -206,7 +206,7 @@ End Class
 
 
 Public Class BankUIModelCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of BankUIModel)
+    Inherits EvrovanUIModelBaseObservableCollection(Of BankUIModel)
 
     ''' <summary>
     ''' Ids are taken from the UI list only, and Nothing entries are skipped. An empty list
@@ -233,11 +233,11 @@ Public Class BankUIModelCollection
 End Class
 
 Public Class BankUIModel
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
     Private _Id As Integer
 
-    <BelletraUIModel(DataField:="Id", PrimaryKey:=True, NullAllowed:=False, UniqueField:=True)>
+    <EvrovanUIModel(DataField:="Id", PrimaryKey:=True, NullAllowed:=False, UniqueField:=True)>
     Public Property Id As Integer
         Get
             Return _Id
@@ -249,17 +249,17 @@ Public Class BankUIModel
         End Set
     End Property
 
-    <BelletraUIModel(DataField:="Name", MaxStringLength:=50)>
+    <EvrovanUIModel(DataField:="Name", MaxStringLength:=50)>
     Public Property Name As String
 
-    <BelletraUIModel(DataField:="BLZ", MaxStringLength:=10)>
+    <EvrovanUIModel(DataField:="BLZ", MaxStringLength:=10)>
     Public Property BLZ As String
 
-    <BelletraUIModel(DataField:="Konto", MaxStringLength:=10)>
+    <EvrovanUIModel(DataField:="Konto", MaxStringLength:=10)>
     Public Property Konto As String
 
 
-    <BelletraUIModel(DataField:="Inhaber", MaxStringLength:=30)>
+    <EvrovanUIModel(DataField:="Inhaber", MaxStringLength:=30)>
     Public Property Inhaber As String
 
 

@@ -1,9 +1,9 @@
 Imports System.Windows.Controls
 Imports System.Windows.Input
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 ''' <summary>
@@ -11,7 +11,7 @@ Imports Belletra.Programmeinstellungen.Schnittstellen
 ''' until the view unloads and saves them.
 ''' </summary>
 Public Class BestSicherheitsabfrageView
-    Dim objSicherheitsabfrage As Basis.Datenbank.SqlConnectResult
+    Dim objSicherheitsabfrage As Quatero.Basis.Datenbank.SqlConnectResult
 
     Sub New()
         ' Dieser Aufruf ist für den Designer erforderlich.
@@ -94,7 +94,7 @@ Public Class BestSicherheitsabfrageViewModel
         Dim LieferantenNummerEinstellung As clsLieferantenAuswahl
         For Each Zeile As tblAdressen_BestSicherheitsabfrage.Adressen_BestSicherheitsabfrageRow In dtAdressen_BestSicherheitsabfrageTable.Rows
             Dim _Modem As New Adressen_BestSicherheitsabfrageUIModel With {
-                .BelletraUIModelList = _listModemODBC,
+                .EvrovanUIModelList = _listModemODBC,
                 .ID = Zeile.ID,
                 .BezVorgabeBestExport = Zeile.BezVorgabeBestExport,
                 .AdressID = Zeile.AdressID}
@@ -125,7 +125,7 @@ Public Class BestSicherheitsabfrageViewModel
 
         ' The row is located by the "ID" primary key, and the value is written to the column named
         ' by dataField. That column name must therefore match a DataTable column.
-        AddHandler _listModemODBC.ItemChanged, Sub(itemChanged As Adressen_BestSicherheitsabfrageUIModel, keys As BelletraUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
+        AddHandler _listModemODBC.ItemChanged, Sub(itemChanged As Adressen_BestSicherheitsabfrageUIModel, keys As EvrovanUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
                                                    Try
                                                        Dim editRow As tblAdressen_BestSicherheitsabfrage.Adressen_BestSicherheitsabfrageRow
                                                        editRow = dtAdressen_BestSicherheitsabfrageTable.FindByID(keys("ID").PropertyValue)
@@ -161,12 +161,12 @@ Public Class BestSicherheitsabfrageViewModel
     ''' The grid arrives as the command parameter. It is committed after the removal so the deleted
     ''' row disappears from the grid.
     ''' </summary>
-    Private Sub Remove(currentDataGrid As BelletraDataGrid)
+    Private Sub Remove(currentDataGrid As EvrovanDataGrid)
         If ListSelectedItem Is Nothing Then
             MsgBox("Sich müssen ein Datensatz auswählen!", MsgBoxStyle.Information, "Belletra Programmeinstellungen - Hinweis")
             Exit Sub
         End If
-        If BelletraMsgBox.Show("Soll der Datensatz wirklich gelöscht werden?", BelletraMsgBoxStyle.YesNoRemember, "Löschen", "Nicht löschen", "ProgEinstellungen", "TextLöschen", "Text löschen Frage") = BelletraMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Soll der Datensatz wirklich gelöscht werden?", EvrovanMsgBoxStyle.YesNoRemember, "Löschen", "Nicht löschen", "ProgEinstellungen", "TextLöschen", "Text löschen Frage") = EvrovanMsgBoxResult.EvrovanYes Then
             BestSicherheitsList.Remove(ListSelectedItem)
             If currentDataGrid IsNot Nothing Then
                 currentDataGrid.CommitAndRefresh()
@@ -251,7 +251,7 @@ Public Class BestSicherheitsabfrageViewModel
                                 ' AdressID 0 names 'Aktivierte Lieferanten'. Otherwise
                                 ' BezVorgabeBestExport is the empty field, and 'Lieferantennummer'
                                 ' is named.
-                                BelletraMsgBox.Show("Das Feld " & IIf(ListSelectedItem.AdressID = 0, "'Aktivierte Lieferanten'", "'Lieferantennummer'") & " muss ausgefüllt sein.", , "Achtung")
+                                EvrovanMsgBox.Show("Das Feld " & IIf(ListSelectedItem.AdressID = 0, "'Aktivierte Lieferanten'", "'Lieferantennummer'") & " muss ausgefüllt sein.", , "Achtung")
                                 TexteCancelSelectedChanged = True
                             End If
                         End If
@@ -280,7 +280,7 @@ Public Class BestSicherheitsabfrageViewModel
 End Class
 
 Public Class Adressen_BestSicherheitsabfrageCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of Adressen_BestSicherheitsabfrageUIModel)
+    Inherits EvrovanUIModelBaseObservableCollection(Of Adressen_BestSicherheitsabfrageUIModel)
 
     ''' <summary>
     ''' Highest ID plus one, skipping Nothing entries. An empty list gives 1, and IDs 3, 7 and 5
@@ -301,18 +301,18 @@ Public Class Adressen_BestSicherheitsabfrageCollection
 End Class
 
 Public Class Adressen_BestSicherheitsabfrageUIModel
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
     ''' <summary>
     ''' Primary key used by FindByID and by the "ID" key lookup in the ItemChanged handler.
     ''' </summary>
-    <BelletraUIModel(DataField:="ID", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
+    <EvrovanUIModel(DataField:="ID", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
     Public Property ID As Integer
 
-    <BelletraUIModel(DataField:="BezVorgabeBestExport")>
+    <EvrovanUIModel(DataField:="BezVorgabeBestExport")>
     Public Property BezVorgabeBestExport As String
 
-    <BelletraUIModel(DataField:="AdressID")>
+    <EvrovanUIModel(DataField:="AdressID")>
     Public Property AdressID As Integer
 
 End Class

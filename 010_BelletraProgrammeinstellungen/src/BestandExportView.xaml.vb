@@ -1,7 +1,7 @@
 Imports System.Windows
 Imports Belletra.Programmeinstellungen.Schnittstellen
-Imports Belletra.Basis
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.WPF
 
 Public Class BestandExportView
     Inherits VorgabeViewControl

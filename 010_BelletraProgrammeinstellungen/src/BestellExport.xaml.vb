@@ -1,6 +1,6 @@
 Imports System.Windows.Controls
-Imports Belletra.Basis
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 ''' <summary>
@@ -45,8 +45,8 @@ Public Class BenutzerdefinierteBestellProfileView
     End Function
 
     Private Sub btnHinzufügen_Click(sender As Object, e As Windows.RoutedEventArgs)
-        If Basis.Datentypen.UtilString.IsStringLeer(tbProfilname.Text) = True Then
-            WPF.BelletraWpfMsgBox.ShowOK("Es wurde kein gültiger Profilname eingetragen")
+        If Quatero.Basis.Datentypen.UtilString.IsStringLeer(tbProfilname.Text) = True Then
+            WPF.EvrovanWpfMsgBox.ShowOK("Es wurde kein gültiger Profilname eingetragen")
             Return
         End If
 
@@ -56,7 +56,7 @@ Public Class BenutzerdefinierteBestellProfileView
         Dim objtblExport As tblVorgabewerteBestellExport.VorgabewerteBestellExportDataTable = objtaExport.GetDataByZielFormat(tbProfilname.Text)
         If Not objtblExport Is Nothing Then
             If objtblExport.Rows.Count > 0 Then
-                WPF.BelletraWpfMsgBox.ShowOK("Das Profil ist bereits an anderer Stelle vergeben. Bitte anderen Profilnamen wählen")
+                WPF.EvrovanWpfMsgBox.ShowOK("Das Profil ist bereits an anderer Stelle vergeben. Bitte anderen Profilnamen wählen")
                 Exit Sub
             End If
         End If
@@ -135,7 +135,7 @@ Public Class VorgabewerteBestellExportViewModel
         Get
             If _CmdRemove Is Nothing Then
                 ' Deletes the row selected through ListSelectedItem.
-                _CmdRemove = New WPF.UiDelegateCommand(Sub(currentDataGrid As BelletraDataGrid) DeleteBestellExportItem(currentDataGrid))
+                _CmdRemove = New WPF.UiDelegateCommand(Sub(currentDataGrid As EvrovanDataGrid) DeleteBestellExportItem(currentDataGrid))
             End If
             Return _CmdRemove
         End Get
@@ -174,15 +174,15 @@ Public Class VorgabewerteBestellExportViewModel
     End Function
 
 
-    Private Sub DeleteBestellExportItem(currentDatagrid As WPF.BelletraDataGrid)
+    Private Sub DeleteBestellExportItem(currentDatagrid As WPF.EvrovanDataGrid)
         If ListSelectedItem Is Nothing Then
             MsgBox("Sie müssen ein Datensatz auswählen!", MsgBoxStyle.Information, "Vorgabewerte Bestell-Export - Hinweis")
             Return
         End If
 
         ' Deletes only on the "Ja" answer.
-        If Basis.Forms.BelletraMsgBox.Show("Soll der Eintrag gelöscht werden?", Basis.Forms.BelletraMsgBoxStyle.vbmsgDeleteQuestion Or Basis.Forms.BelletraMsgBoxStyle.vbmsgNeinJa,
-                                  "Löschen", "Nicht löschen", "ProgEinstellungen", "Löschen", "Bestell-Export Eintrag löschen Frage") = Basis.Forms.BelletraMsgBoxResult.vbmsgJa Then
+        If Quatero.Basis.Forms.EvrovanMsgBox.Show("Soll der Eintrag gelöscht werden?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.vbmsgDeleteQuestion Or Quatero.Basis.Forms.EvrovanMsgBoxStyle.vbmsgNeinJa,
+                                  "Löschen", "Nicht löschen", "ProgEinstellungen", "Löschen", "Bestell-Export Eintrag löschen Frage") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
             ' Delete marks the row and Update then writes the deletion.
             SelectedDataRow.Delete()
             objVorgabewerteBestellExportTA.Update(dtVorgabewerteBestellExport)

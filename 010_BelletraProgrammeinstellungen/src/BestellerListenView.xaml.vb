@@ -1,5 +1,5 @@
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis
 Imports System.Windows
 Imports System.Windows.Input
 Imports Belletra.Programmeinstellungen.Schnittstellen

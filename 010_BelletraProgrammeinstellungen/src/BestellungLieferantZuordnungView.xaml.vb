@@ -1,7 +1,7 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 Public Class BestellungLieferantZuordnungView

@@ -2,10 +2,10 @@ Imports System.ComponentModel
 Imports System.Windows
 Imports System.Windows.Controls
 Imports System.Windows.Input
-Imports Belletra.Basis
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis
+Imports Quatero.Basis.Forms
 Imports Belletra.Basis.tblArtikel_BestellungLieferantZuordnenTableAdapters
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 ''' <summary>
@@ -33,7 +33,7 @@ Public Class BestellungLieferantZuordnungViewModel
         Dim newObservableCollection As New BestellungLieferantZuordnungCollection()
         For Each dtRow As tblArtikel_BestellungLieferantZuordnen.Artikel_BestellungLieferantZuordnenRow In dtLieferantZuordnenTable.Rows
             Dim objNewSeite As New BestellungLieferantUIModel With {
-                .BelletraUIModelList = newObservableCollection,
+                .EvrovanUIModelList = newObservableCollection,
                 .LieferantNr = dtRow.LieferantNr,
                 .BestBeiLieferant = dtRow.BestBeiLieferant
                 }
@@ -95,7 +95,7 @@ Public Class BestellungLieferantZuordnungViewModel
                                                         ' Key 0 matches the placeholder row written by the
                                                         ' ItemAdded handler.
                                                         Dim objseite As New BestellungLieferantUIModel With {
-                                                           .BelletraUIModelList = BestellungLieferantList,
+                                                           .EvrovanUIModelList = BestellungLieferantList,
                                                            .LieferantNr = 0,
                                                            .BestBeiLieferant = 0
                                                            }
@@ -117,16 +117,16 @@ Public Class BestellungLieferantZuordnungViewModel
             Else
                 If _CmdRemove Is Nothing Then
                     ' The parameter is the grid passed as CommandParameter in the view's XAML.
-                    _CmdRemove = New UiDelegateCommand(Sub(currentDataGrid As BelletraDataGrid)
+                    _CmdRemove = New UiDelegateCommand(Sub(currentDataGrid As EvrovanDataGrid)
 
                                                            If ListSelectedItem Is Nothing Then
                                                                MsgBox("Sie müssen einen Datensatz auswählen!", MsgBoxStyle.Information, "Belletra Programmeinstellungen - Hinweis")
                                                                Return
                                                            End If
 
-                                                           Dim result As BelletraMsgBoxResult = BelletraMsgBox.Show("Soll der Datensatz wirklich gelöscht werden?", BelletraMsgBoxStyle.YesNo + BelletraMsgBoxStyle.ActivateRadioDelete, "Löschen", "Nicht löschen", "ProgEinstellungen", "Löschen", "Datensatz löschen Frage")
+                                                           Dim result As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Soll der Datensatz wirklich gelöscht werden?", EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.ActivateRadioDelete, "Löschen", "Nicht löschen", "ProgEinstellungen", "Löschen", "Datensatz löschen Frage")
 
-                                                           If result = BelletraMsgBoxResult.Yes Then
+                                                           If result = EvrovanMsgBoxResult.EvrovanYes Then
 
                                                                ' Nothing is deleted in the database here. The
                                                                ' removal reaches it only when the view is left.
@@ -197,21 +197,21 @@ Public Class BestellungLieferantZuordnungViewModel
 End Class
 
 Public Class LieferantAuswahlCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of LieferantenAuswahlObjekt)
+    Inherits EvrovanUIModelBaseObservableCollection(Of LieferantenAuswahlObjekt)
 End Class
 
 Public Class BestellungLieferantZuordnungCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of BestellungLieferantUIModel)
+    Inherits EvrovanUIModelBaseObservableCollection(Of BestellungLieferantUIModel)
 End Class
 
 Public Class BestellungLieferantUIModel
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
     Private _LieferantNr As Integer
     ''' <summary>
     ''' Key column: rows are found and deleted by this value, and it may be neither null nor empty.
     ''' </summary>
-    <BelletraUIModel(DataField:="LieferantNr", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
+    <EvrovanUIModel(DataField:="LieferantNr", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
     Public Property LieferantNr As Integer
         Get
             Return _LieferantNr
@@ -225,7 +225,7 @@ Public Class BestellungLieferantUIModel
     ''' Nullable, so a mapping can exist without a target supplier.
     ''' </summary>
     Private _BestBeiLieferant As Integer?
-    <BelletraUIModel(DataField:="BestBeiLieferant")>
+    <EvrovanUIModel(DataField:="BestBeiLieferant")>
     Public Property BestBeiLieferant As Integer?
         Get
             Return _BestBeiLieferant

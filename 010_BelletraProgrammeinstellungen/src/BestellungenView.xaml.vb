@@ -1,6 +1,6 @@
 Imports Belletra.Programmeinstellungen.Schnittstellen
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
 
 ''' <summary>
 ''' View for order print template settings, with no code-behind logic.

@@ -1,5 +1,5 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.WPF
 
 Public Class BestellungenViewModel : Inherits ViewModelNotifyPropertyChanged
 

@@ -1,6 +1,6 @@
 Imports System.IO
 Imports System.Windows
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 Public Class BrataVanRegalView
@@ -11,7 +11,7 @@ Public Class BrataVanRegalView
         ' An empty path is left alone. Only an existing, non-empty path that is missing triggers
         ' the question.
         If LokalerPfad.Text <> "" AndAlso Not Directory.Exists(LokalerPfad.Text) Then
-            If BelletraWpfMsgBox.Show("Form_Vorgabewerte_BratavanRegalmanager",
+            If EvrovanWpfMsgBox.Show("Form_Vorgabewerte_BratavanRegalmanager",
                                      "Pfad fehlt",
                                      "Der lokale Pfad existiert nicht, soll er angelegt werden?",
                                      "Pfad fehlt", "Pfad anlegen", "Nicht anlegen") = vbYes Then

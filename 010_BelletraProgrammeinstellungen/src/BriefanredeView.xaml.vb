@@ -2,13 +2,13 @@ Imports System.ComponentModel
 Imports System.Windows.Controls
 Imports System.Windows.Controls.Primitives
 Imports System.Windows.Input
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 Imports BelleTra.Adressen.Allgemein
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 Imports Belletra.Adressen
-Imports Belletra.Basis
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis
+Imports Quatero.Basis.Forms
 Public Class BriefanredeView
     Inherits VorgabeViewControl
 
@@ -19,7 +19,7 @@ Public Class BriefanredeView
         ' This call is required by the designer.
         InitializeComponent()
 
-        objBriefanrede = belleTra.Basis.Datenbank.SQLConnect.GetDataEdit("SELECT AnredeID, Anrede FROM [Brief Anreden]")
+        objBriefanrede = Quatero.Basis.Datenbank.SQLConnect.GetDataEdit("SELECT AnredeID, Anrede FROM [Brief Anreden]")
 
     End Sub
 
@@ -75,7 +75,7 @@ Public Class BriefanredeViewModel
 		For Each dr In dtBriefanredenTable.Rows
 
 			Dim objBriefanrede As New BriefanredeUIModel
-			objBriefanrede.BelletraUIModelList = dstTemp
+			objBriefanrede.EvrovanUIModelList = dstTemp
 			objBriefanrede.Anrede = dr.Anrede
 			objBriefanrede.AnredeID = dr.AnredeID
 
@@ -141,7 +141,7 @@ Public Class BriefanredeViewModel
 	Public ReadOnly Property CmdRemove As ICommand
 		Get
 			If (_CmdRemove Is Nothing) Then
-				_CmdRemove = New UiDelegateCommand(Sub(x) DoRemove(DirectCast(x, BelletraDataGrid)))
+				_CmdRemove = New UiDelegateCommand(Sub(x) DoRemove(DirectCast(x, EvrovanDataGrid)))
 			End If
 
 			Return _CmdRemove
@@ -194,14 +194,14 @@ Public Class BriefanredeViewModel
 		ListSelectedItem = newItem
 	End Sub
 
-	Private Sub DoRemove(ByVal currentDataGrid As BelletraDataGrid)
+	Private Sub DoRemove(ByVal currentDataGrid As EvrovanDataGrid)
 		If ListSelectedItem Is Nothing Then
 			MsgBox("Sie müssen eine Briefanrede auswählen!", MsgBoxStyle.Information, "Belletra Programmeinstellungen - Hinweis")
 			Exit Sub
 		End If
 
 		' No is the default button, so Enter alone does not delete.
-		If BelletraMsgBox.Show("Soll die Briefanrede wirklich gelöscht werden?", BelletraMsgBoxStyle.vbYesNo Or BelletraMsgBoxStyle.vbDefaultButton2, "Löschen", "Nicht löschen", "ProgEinstellungen", "BriefanredeLöschen", "Briefanrede löschen Frage") = BelletraMsgBoxResult.vbYes Then
+		If EvrovanMsgBox.Show("Soll die Briefanrede wirklich gelöscht werden?", EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.DefaultButtonNo, "Löschen", "Nicht löschen", "ProgEinstellungen", "BriefanredeLöschen", "Briefanrede löschen Frage") = EvrovanMsgBoxResult.EvrovanYes Then
 			BriefanredeListe.Remove(ListSelectedItem)
 
 			If currentDataGrid IsNot Nothing Then
@@ -213,7 +213,7 @@ Public Class BriefanredeViewModel
 End Class
 
 Public Class BriefanredeUIModelCollection
-	Inherits BelletraUIModelBaseObservableCollection(Of BriefanredeUIModel)
+	Inherits EvrovanUIModelBaseObservableCollection(Of BriefanredeUIModel)
 
 	Public Sub New()
 		MyBase.New()
@@ -242,7 +242,7 @@ Public Class BriefanredeUIModelCollection
 End Class
 
 Public Class BriefanredeUIModel
-	Inherits BelletraUIModelBase
+	Inherits EvrovanUIModelBase
 
 	Public Sub New()
 		MyBase.New()
@@ -253,7 +253,7 @@ Public Class BriefanredeUIModel
 	''' <summary>
 	''' Letter salutations allow 40 characters, address salutations only 30.
 	''' </summary>
-	<BelletraUIModel(DataField:="Anrede", MaxStringLength:=40)>
+	<EvrovanUIModel(DataField:="Anrede", MaxStringLength:=40)>
 	Public Property Anrede As String
 		Get
 			Return _Anrede
@@ -266,7 +266,7 @@ Public Class BriefanredeUIModel
 	End Property
 
 	Private _AnredeID As Integer
-	<BelletraUIModel(DataField:="AnredeID", PrimaryKey:=True, UniqueField:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
+	<EvrovanUIModel(DataField:="AnredeID", PrimaryKey:=True, UniqueField:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
 	Public Property AnredeID As Integer
 		Get
 			Return _AnredeID

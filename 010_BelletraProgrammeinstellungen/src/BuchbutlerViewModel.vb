@@ -2,12 +2,12 @@ Imports System.ComponentModel
 Imports System.Windows
 Imports System.Windows.Input
 Imports LiBraS.Artikel.Datenzugriff
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Datentypen
 Imports Belletra.Basis.Variables
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.WPF
 Imports BelleTra.Kasse
 
 Public Class BuchbutlerViewModel
@@ -40,7 +40,7 @@ Public Class BuchbutlerViewModel
     Public ReadOnly Property CmdApiTest As ICommand
         Get
             If _CmdApiTest Is Nothing Then
-                _CmdApiTest = New UiDelegateCommand(Sub(parameter As String) BelletraWpfMsgBox.ShowSimple("Verbindungstest nicht implementiert", "Fehler", "OK"))
+                _CmdApiTest = New UiDelegateCommand(Sub(parameter As String) EvrovanWpfMsgBox.ShowSimple("Verbindungstest nicht implementiert", "Fehler", "OK"))
             End If
             Return _CmdApiTest
         End Get
@@ -54,7 +54,7 @@ Public Class BuchbutlerViewModel
     Public ReadOnly Property CmdBuchbutlerOlaTest As ICommand
         Get
             If _CmdBuchbutlerOlaTest Is Nothing Then
-                _CmdBuchbutlerOlaTest = New UiDelegateCommand(Sub(parameter As String) BelletraWpfMsgBox.ShowSimple("Buchbutler OLATest nicht implementiert", "Fehler", "OK"))
+                _CmdBuchbutlerOlaTest = New UiDelegateCommand(Sub(parameter As String) EvrovanWpfMsgBox.ShowSimple("Buchbutler OLATest nicht implementiert", "Fehler", "OK"))
             End If
             Return _CmdBuchbutlerOlaTest
         End Get

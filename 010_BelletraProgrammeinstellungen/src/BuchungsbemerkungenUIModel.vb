@@ -1,18 +1,18 @@
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 Public Class BuchungsbemerkungenUIModelCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of BuchungsbemerkungenUIModel)
+    Inherits EvrovanUIModelBaseObservableCollection(Of BuchungsbemerkungenUIModel)
 End Class
 
 Public Class BuchungsbemerkungenUIModel
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
     Private _Buchungsgrund As String
 
     ''' <summary>
     ''' Buchungsgrund is the primary key and is limited to 50 characters, so renaming an entry
     ''' changes its key.
     ''' </summary>
-    <BelletraUIModel(DataField:="Buchungsgrund", PrimaryKey:=True, MaxStringLength:=50)>
+    <EvrovanUIModel(DataField:="Buchungsgrund", PrimaryKey:=True, MaxStringLength:=50)>
     Public Property Buchungsgrund As String
         Get
             Return _Buchungsgrund

@@ -1,8 +1,8 @@
 Imports System.ComponentModel
 Imports System.Windows.Controls
 Imports System.Windows.Input
-Imports Belletra.Basis
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.WPF
 
 Public Class BuchungsbemerkungenViewModel
     Inherits ViewModelNotifyPropertyChanged
@@ -23,7 +23,7 @@ Public Class BuchungsbemerkungenViewModel
         Dim motivListe = New BuchungsbemerkungenUIModelCollection
         For Each row As tbl_Artikel_Buchungsbemerkungen.Artikel_BuchungsbemerkungenRow In dtBuchungsbemerkungenTable.Rows
             Dim newModel As New BuchungsbemerkungenUIModel()
-            newModel.BelletraUIModelList = motivListe
+            newModel.EvrovanUIModelList = motivListe
             newModel.Buchungsgrund = row.Buchungsgrund
             motivListe.Add(newModel)
         Next
@@ -93,15 +93,15 @@ Public Class BuchungsbemerkungenViewModel
     ''' With a grid passed, the pending edit is committed and the deletion is written to the
     ''' database at once. Without one, it waits until the page is unloaded.
     ''' </summary>
-    Private Sub HandleCmdRemove(ByVal currentDataGrid As BelletraDataGrid)
+    Private Sub HandleCmdRemove(ByVal currentDataGrid As EvrovanDataGrid)
         If ListSelectedItem Is Nothing Then
             MsgBox("Sie müssen eine Buchungsbemerkung auswählen!", MsgBoxStyle.Information, "Belletra Programmeinstellungen - Hinweis")
             Exit Sub
         End If
-        If Forms.BelletraMsgBox.Show("Soll die Buchunsgbemerkung wirklich gelöscht werden?",
-                Forms.BelletraMsgBoxStyle.YesNo + Forms.BelletraMsgBoxStyle.Question + Forms.BelletraMsgBoxStyle.DefaultButton2,
+        If Forms.EvrovanMsgBox.Show("Soll die Buchunsgbemerkung wirklich gelöscht werden?",
+                Forms.EvrovanMsgBoxStyle.ButtonYesNo + Forms.EvrovanMsgBoxStyle.PictureInformation + Forms.EvrovanMsgBoxStyle.DefaultButtonNo,
                 "Löschen", "Nicht löschen",
-                "ProgEinstellungen", "BBuchungsbemerkungLöschen", "Buchungsbemerkung löschen Frage") = Forms.BelletraMsgBoxResult.Yes Then
+                "ProgEinstellungen", "BBuchungsbemerkungLöschen", "Buchungsbemerkung löschen Frage") = Forms.EvrovanMsgBoxResult.EvrovanYes Then
             BuchungsgrundListe.Remove(ListSelectedItem)
             If currentDataGrid IsNot Nothing Then
                 currentDataGrid.CommitAndRefresh()
@@ -121,7 +121,7 @@ Public Class BuchungsbemerkungenViewModel
         Return True
     End Function
 
-    Private Sub BuchungsgrundListe_ItemChanged(ByVal itemChanged As BuchungsbemerkungenUIModel, ByVal keys As BelletraUIModelBase.PrimaryKeyPropertyCollection, ByVal dataField As String, ByVal value As Object)
+    Private Sub BuchungsgrundListe_ItemChanged(ByVal itemChanged As BuchungsbemerkungenUIModel, ByVal keys As EvrovanUIModelBase.PrimaryKeyPropertyCollection, ByVal dataField As String, ByVal value As Object)
         Try
             ' The row is found by the key value passed in keys, and then the changed column is set
             ' by its field name.

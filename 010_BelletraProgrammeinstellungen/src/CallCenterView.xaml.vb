@@ -1,6 +1,6 @@
 Imports System.Windows
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datenbank
 Imports Belletra.Programmeinstellungen.Schnittstellen
 Imports System.Windows.Controls
 ''' <summary>

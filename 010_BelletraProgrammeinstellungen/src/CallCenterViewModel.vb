@@ -1,5 +1,5 @@
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.WPF
 
 ''' <summary>
 ''' Settings for call-center synchronisation. While Loading is True, changes to
@@ -9,7 +9,7 @@ Public Class CallCenterViewModel
     Inherits ViewModelNotifyPropertyChanged
 
     Public Class AbgleichObjekt
-        Inherits BelletraUIModelBase
+        Inherits EvrovanUIModelBase
         Public Property ID As Integer
         Public Property Bezeichnung As String
 
@@ -79,7 +79,7 @@ Public Class CallCenterViewModel
     ''' declines, Activated is reset to the stored state and no SQL runs.
     ''' </summary>
     Sub CallCenterModul_WebInterfaceAktivieren(ByRef Activated As Boolean)
-        If BelletraWpfMsgBox.ShowSimple("Sollen die notwendigen Datenbankaktualisierungen für das Call Center Modul jetzt durchgeführt werden?", "CallCenter Modul", "Datenbank jetzt aktualisieren", "Datenbank nicht aktualisieren") = MsgBoxResult.Yes Then
+        If EvrovanWpfMsgBox.ShowSimple("Sollen die notwendigen Datenbankaktualisierungen für das Call Center Modul jetzt durchgeführt werden?", "CallCenter Modul", "Datenbank jetzt aktualisieren", "Datenbank nicht aktualisieren") = MsgBoxResult.Yes Then
             If Activated = True Then
 
                 ' Inserts and changes to MengeBestellt or MengeZugewiesen queue the VorgangNr with
@@ -171,7 +171,7 @@ Public Class CallCenterViewModel
 
             ' Starts the sync only after both queues are filled. All arguments are the same fixed
             ' marker string.
-            Dim acc As New BelletraWpfAccessAufruf
+            Dim acc As New EvrovanWpfAccessAufruf
             acc.RunFunctionWithArgs("COM_CallCenterStarteAbgleich", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚")
         End If
     End Sub

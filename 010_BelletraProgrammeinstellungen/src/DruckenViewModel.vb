@@ -1,13 +1,13 @@
 Imports System.Windows.Input
-Imports Belletra.Basis
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.WPF
 
 ''' <summary>
 ''' Settings page for receipts and printing. Receipt type and print mode are held here and written
 ''' back only by Unload_VorgabewerteSaveValues, not on each change.
 ''' </summary>
 Public Class DruckenViewModel
-    Inherits Belletra.Basis.WPF.ViewModelNotifyPropertyChanged
+    Inherits Quatero.Basis.WPF.ViewModelNotifyPropertyChanged
 
 
     Private _DefaultBeleg As Integer

@@ -1,7 +1,7 @@
 Imports System.Windows.Controls
 Imports System.Windows.Input
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 ''' <summary>
@@ -12,7 +12,7 @@ Public Class ELSVerzeichnisseView
     Implements System.Windows.Markup.IComponentConnector
 
     Private objVerzeichnisse As SqlConnectResult
-    Friend WithEvents grdELSVerzeichnisse As Belletra.Basis.WPF.BelletraDataGrid
+    Friend WithEvents grdELSVerzeichnisse As Quatero.Basis.WPF.EvrovanDataGrid
     Friend WithEvents btnHinzufügen As System.Windows.Controls.Button
     Friend WithEvents btnEntfernen As System.Windows.Controls.Button
     Private _contentLoaded As Boolean
@@ -119,7 +119,7 @@ Public Class ELSVerzeichnisseView
         ' The ids follow the order of the named elements in the XAML; any other id only marks the
         ' content as loaded.
         If (connectionId = 1) Then
-            Me.grdELSVerzeichnisse = CType(target, Belletra.Basis.WPF.BelletraDataGrid)
+            Me.grdELSVerzeichnisse = CType(target, Quatero.Basis.WPF.EvrovanDataGrid)
             Return
         End If
         If (connectionId = 2) Then

@@ -1,11 +1,11 @@
 Imports System.Windows.Controls
 Imports System.Windows.Data
-Imports Belletra.Basis
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.WPF
 Imports System.Windows.Input
 Imports System.Data
 
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Forms
 
 Imports Belletra.Programmeinstellungen.BelletraUIModelProgEinstellungIndexContainerBase
 
@@ -41,7 +41,7 @@ Public Class ELSVerzeichnisseViewModel
                 ' result, loading does not fire ItemAdded and does not create extra table rows.
                 Dim NeuesObjekt = New ELSVerzeichnisseUIModel
                 ' The model needs its collection set before it is added.
-                NeuesObjekt.BelletraUIModelList = ELSVerzeichnisseUIModelCollection
+                NeuesObjekt.EvrovanUIModelList = ELSVerzeichnisseUIModelCollection
                 NeuesObjekt.Pfad = row.Pfad
                 NeuesObjekt.Filter = row.Filter
                 NeuesObjekt.ELSTyp = row.ELSTyp
@@ -109,7 +109,7 @@ Public Class ELSVerzeichnisseViewModel
                                                                   End Sub
 
         ' The changed value is written to the column named by dataField.
-        AddHandler ELSVerzeichnisseUIModelCollection.ItemChanged, Sub(itemChanged As ELSVerzeichnisseUIModel, keys As BelletraUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
+        AddHandler ELSVerzeichnisseUIModelCollection.ItemChanged, Sub(itemChanged As ELSVerzeichnisseUIModel, keys As EvrovanUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
 
                                                                       Try
 
@@ -158,14 +158,14 @@ Public Class ELSVerzeichnisseViewModel
             If _CmdRemove Is Nothing Then
                 ' The bound grid is passed as the parameter. It may be Nothing, in which case no
                 ' refresh is done.
-                _CmdRemove = New UiDelegateCommand(Sub(currentDataGrid As BelletraDataGrid)
+                _CmdRemove = New UiDelegateCommand(Sub(currentDataGrid As EvrovanDataGrid)
                                                        If ListSelectedItem Is Nothing Then
                                                            MsgBox("Sie müssen ein Datensatz auswählen!", vbInformation, "Belletra Programmeinstellungen - Hinweis")
                                                            Exit Sub
                                                        End If
-                                                       Dim Frage = BelletraMsgBox.Show("Soll das ELS Verzeichnis gelöscht werden?", 21114, "Löschen", "Nicht löschen", "ProgEinstellungen", "Löschen", "ELS Verzeichnis löschen Frage")
+                                                       Dim Frage = EvrovanMsgBox.Show("Soll das ELS Verzeichnis gelöscht werden?", 21114, "Löschen", "Nicht löschen", "ProgEinstellungen", "Löschen", "ELS Verzeichnis löschen Frage")
 
-                                                       If Frage = BelletraMsgBoxResult.Yes Then
+                                                       If Frage = EvrovanMsgBoxResult.EvrovanYes Then
                                                            ' Removing fires ItemDeleted, which deletes the
                                                            ' table row by key.
                                                            ArtikelELSVerzeichnisseList.Remove(Me.ListSelectedItem)
@@ -271,7 +271,7 @@ End Class
 
 #Region "BelletraUIModelBase-Implementations for this viewmodel"
 Public Class ELSVerzeichnisseUIModelCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of ELSVerzeichnisseUIModel)
+    Inherits EvrovanUIModelBaseObservableCollection(Of ELSVerzeichnisseUIModel)
 
 End Class
 
@@ -280,7 +280,7 @@ End Class
 ''' not be empty.
 ''' </summary>
 Public Class ELSVerzeichnisseUIModel
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
     Public Property Row As tblArtikel_ELS_Verzeichnisse.Artikel_ELS_VerzeichnisseRow
 
@@ -291,7 +291,7 @@ Public Class ELSVerzeichnisseUIModel
 #Region "Properties"
 
     Private _Pfad As String
-    <BelletraUIModel(DataField:="Pfad", EmptyStringAllowed:=False, MaxStringLength:=200, NullAllowed:=False, UniqueField:=False, PrimaryKey:=True)>
+    <EvrovanUIModel(DataField:="Pfad", EmptyStringAllowed:=False, MaxStringLength:=200, NullAllowed:=False, UniqueField:=False, PrimaryKey:=True)>
     Public Property Pfad As String
         Get
             Return _Pfad
@@ -305,7 +305,7 @@ Public Class ELSVerzeichnisseUIModel
     End Property
 
     Private _Filter As String
-    <BelletraUIModel(DataField:="Filter", EmptyStringAllowed:=False, MaxStringLength:=50, NullAllowed:=False, UniqueField:=False, PrimaryKey:=True)>
+    <EvrovanUIModel(DataField:="Filter", EmptyStringAllowed:=False, MaxStringLength:=50, NullAllowed:=False, UniqueField:=False, PrimaryKey:=True)>
     Public Property Filter As String
         Get
             Return _Filter
@@ -322,7 +322,7 @@ Public Class ELSVerzeichnisseUIModel
     ''' <summary>
     ''' Declared NullAllowed even though the property is a non-nullable Integer.
     ''' </summary>
-    <BelletraUIModel(DataField:="ELSTyp", NullAllowed:=True)>
+    <EvrovanUIModel(DataField:="ELSTyp", NullAllowed:=True)>
     Public Property ELSTyp As Integer
         Get
             Return _ELSTyp
@@ -336,7 +336,7 @@ Public Class ELSVerzeichnisseUIModel
     End Property
 
     Private _NichtZusammenfassen As Boolean
-    <BelletraUIModel(DataField:="NichtZusammenfassen", NullAllowed:=False)>
+    <EvrovanUIModel(DataField:="NichtZusammenfassen", NullAllowed:=False)>
     Public Property NichtZusammenfassen As Boolean
         Get
             Return _NichtZusammenfassen
@@ -350,7 +350,7 @@ Public Class ELSVerzeichnisseUIModel
     End Property
 
     Private _NachRefNrGruppieren As Boolean
-    <BelletraUIModel(DataField:="NachRefNrGruppieren", NullAllowed:=False)>
+    <EvrovanUIModel(DataField:="NachRefNrGruppieren", NullAllowed:=False)>
     Public Property NachRefNrGruppieren As Boolean
         Get
             Return _NachRefNrGruppieren
@@ -364,7 +364,7 @@ Public Class ELSVerzeichnisseUIModel
     End Property
 
     Private _BeiStdELSVerarbeitungIgnorieren As Boolean
-    <BelletraUIModel(DataField:="BeiStdELSVerarbeitungIgnorieren", NullAllowed:=False)>
+    <EvrovanUIModel(DataField:="BeiStdELSVerarbeitungIgnorieren", NullAllowed:=False)>
     Public Property BeiStdELSVerarbeitungIgnorieren As Boolean
         Get
             Return _BeiStdELSVerarbeitungIgnorieren

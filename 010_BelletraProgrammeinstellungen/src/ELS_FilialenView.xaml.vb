@@ -1,10 +1,10 @@
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 Partial Public Class ELS_FilialenView
     Inherits VorgabeViewControl
 
-    Private objFilialen As Basis.Datenbank.SqlConnectResult
+    Private objFilialen As Quatero.Basis.Datenbank.SqlConnectResult
 
     ''' <summary>
     ''' A False result from saving sets this view back as the current content, so the user stays on

@@ -1,9 +1,9 @@
 Imports System.Windows
 Imports System.Windows.Controls
 Imports System.Windows.Input
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 ''' <summary>
@@ -25,7 +25,7 @@ Public Class ELS_FilialenViewModel
         Dim filialenCol As New Artikel_ELS_FilialenCollection
         For Each row As Basis.tblArtikel_ELS_Filialen.Artikel_ELS_FilialenRow In dtArtikel_ELS_FilialenTable.Rows
             Dim StatusItem As New Artikel_ELS_FililalUIModel With {
-                .BelletraUIModelList = filialenCol,
+                .EvrovanUIModelList = filialenCol,
                 .AdrGruppe = row.AdrGruppe,
                 .AdrNummer = row.AdrNummer,
                 .ELS_FileName = row.ELS_FileName,
@@ -78,14 +78,14 @@ Public Class ELS_FilialenViewModel
         Get
             If _CmdRemove Is Nothing Then
                 _CmdRemove = New UiDelegateCommand(
-                            Sub(currentDataGrid As BelletraDataGrid)
+                            Sub(currentDataGrid As EvrovanDataGrid)
                                 ' With nothing selected, only the hint is shown and nothing is
                                 ' removed.
                                 If FilialenSelectedItem Is Nothing Then
                                     MsgBox("Sie müssen eine Filiale auswählen!", vbInformation + vbOKOnly, "Belletra Programmeinstellungen - Hinweis")
                                 End If
                                 If Not FilialenSelectedItem Is Nothing Then
-                                    If BelletraMsgBox.Show("Soll die Filiale (" & Trim(UtilString.NZ(FilialenSelectedItem.AdrNummer)) & ") gelöscht werden?", BelletraMsgBoxStyle.JaNein Or BelletraMsgBoxStyle.Frage, "Löschen", "Nicht Löschen", "ProgEinstellungen", "TextLöschen", "Text löschen Frage") = BelletraMsgBoxResult.Ja Then
+                                    If EvrovanMsgBox.Show("Soll die Filiale (" & Trim(UtilString.NZ(FilialenSelectedItem.AdrNummer)) & ") gelöscht werden?", EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.PictureInformation, "Löschen", "Nicht Löschen", "ProgEinstellungen", "TextLöschen", "Text löschen Frage") = EvrovanMsgBoxResult.EvrovanYes Then
                                         ' Removing from the collection raises ItemDeleted, which
                                         ' marks the table row as deleted. The database row is
                                         ' removed only by the Update on unload.
@@ -190,7 +190,7 @@ Public Class ELS_FilialenViewModel
             currentRow.Delete()
         End If
     End Sub
-    Private Sub FilialenCollection_ItemChanged(itemChanged As Artikel_ELS_FililalUIModel, keys As BelletraUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
+    Private Sub FilialenCollection_ItemChanged(itemChanged As Artikel_ELS_FililalUIModel, keys As EvrovanUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
         Try
             Dim currentRow As Basis.tblArtikel_ELS_Filialen.Artikel_ELS_FilialenRow
             ' The group and number come from keys, while the file name comes from the item itself.

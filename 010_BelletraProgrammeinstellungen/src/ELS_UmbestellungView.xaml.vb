@@ -1,15 +1,15 @@
 Imports System.Windows
 Imports System.Windows.Controls
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Forms
 Imports Belletra.Programmeinstellungen.Schnittstellen
 Public Class ELS_UmbestellungView
     Inherits VorgabeViewControl
     Implements System.Windows.Markup.IComponentConnector
 
     Private objUmbestellung As SqlConnectResult
-    Friend WithEvents grdELS_Umbestellung As Belletra.Basis.WPF.BelletraDataGrid
+    Friend WithEvents grdELS_Umbestellung As Quatero.Basis.WPF.EvrovanDataGrid
     Friend WithEvents btnHinzufügen As System.Windows.Controls.Button
     Friend WithEvents btnEntfernen As System.Windows.Controls.Button
     Private _contentLoaded As Boolean
@@ -90,7 +90,7 @@ Sub New()
         ' The ids follow the order of the named elements in the XAML; any other id only marks the
         ' content as loaded.
         If (connectionId = 1) Then
-            Me.grdELS_Umbestellung = CType(target, Belletra.Basis.WPF.BelletraDataGrid)
+            Me.grdELS_Umbestellung = CType(target, Quatero.Basis.WPF.EvrovanDataGrid)
             Return
         End If
         If (connectionId = 2) Then

@@ -1,9 +1,9 @@
 Imports System.ComponentModel
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Forms
 Imports System.Windows
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 ''' <summary>
 ''' Holds the rules that send orders a supplier cannot deliver to another supplier. List edits are
@@ -34,7 +34,7 @@ Public Class ELS_UmbestellungViewModel
             ' The caption texts are set on every item. BelletraUIModelList links the item back to
             ' its collection.
             objSub = New ELS_UmbestellungUIModel() With {
-                                        .BelletraUIModelList = objListe,
+                                        .EvrovanUIModelList = objListe,
                                         .VonLieferant = objRow.VonLieferant,
                                         .NachLieferant = objRow.NachLieferant,
                                         .InBestellStapel = objRow.InBestellStapel,
@@ -72,7 +72,7 @@ Public Class ELS_UmbestellungViewModel
                                          End Sub
 
         AddHandler objListe.ItemChanged, Sub(itemChanged As ELS_UmbestellungUIModel,
-                                                       keys As BelletraUIModelBase.PrimaryKeyPropertyCollection,
+                                                       keys As EvrovanUIModelBase.PrimaryKeyPropertyCollection,
                                                        dataField As String,
                                                        value As Object)
                                              Try
@@ -102,7 +102,7 @@ Public Class ELS_UmbestellungViewModel
             If objCommand Is Nothing Then
                 objCommand = New UiDelegateCommand(Sub(a)
                                                        Dim objItem As New ELS_UmbestellungUIModel()
-                                                       objItem.BelletraUIModelList = ELSUmbestellungList
+                                                       objItem.EvrovanUIModelList = ELSUmbestellungList
                                                        ' Assigning Nothing leaves both supplier numbers and
                                                        ' InBestellStapel at 0. The ListSelectedItem setter
                                                        ' treats a supplier number of 0 as not yet chosen.
@@ -126,21 +126,21 @@ Public Class ELS_UmbestellungViewModel
             If objCommand Is Nothing Then
                 objCommand = New UiDelegateCommand(Sub(o)
                                                        ' Prüfen ob er Remove will
-                                                       Dim objDataGrid As BelletraDataGrid = DirectCast(o, BelletraDataGrid)
+                                                       Dim objDataGrid As EvrovanDataGrid = DirectCast(o, EvrovanDataGrid)
                                                        ' Removal acts on the selected item, not on the grid
                                                        ' passed in.
                                                        If ListSelectedItem Is Nothing Then
                                                            MsgBox("Sie müssen einen Datensatz auswählen!", MsgBoxStyle.Information, "Belletra Programmeinstellungen - Hinweis")
                                                            Exit Sub
                                                        End If
-                                                       Dim eErgebnis As BelletraMsgBoxResult
-                                                       eErgebnis = BelletraMsgBox.Show("Soll der Datensatz wirklich gelöscht werden?", BelletraMsgBoxStyle.Buttons_YesNo + BelletraMsgBoxStyle.Attrib_DefaultButton2 + BelletraMsgBoxStyle.Image_Warning + BelletraMsgBoxStyle.Modally_Modal, "Löschen", "Nicht löschen", "ProgEinstellungen",
+                                                       Dim eErgebnis As EvrovanMsgBoxResult
+                                                       eErgebnis = EvrovanMsgBox.Show("Soll der Datensatz wirklich gelöscht werden?", EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.DefaultButtonNo + EvrovanMsgBoxStyle.PictureExclamation + EvrovanMsgBoxStyle.Modally_Modal, "Löschen", "Nicht löschen", "ProgEinstellungen",
                                                                            "ELS_Umbestellung", "Datensatz löschen Frage")
 
                                                        ' Only the answer Ja removes the item; any other
                                                        ' answer leaves the list unchanged.
                                                        Select Case eErgebnis
-                                                           Case BelletraMsgBoxResult.Ja
+                                                           Case EvrovanMsgBoxResult.EvrovanYes
                                                                ELSUmbestellungList.Remove(ListSelectedItem)
                                                                If objDataGrid IsNot Nothing Then
                                                                    objDataGrid.CommitAndRefresh()
@@ -233,20 +233,20 @@ Public Class ELS_UmbestellungViewModel
 End Class
 
 Public Class LieferantenAuswahlObjekt
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
     Property Nummer As Integer            'für den Lieferanten
     Property SuchName As String            'für den Lieferanten
 End Class
 Public Class ELS_UmbestellungUIModelCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of ELS_UmbestellungUIModel)
+    Inherits EvrovanUIModelBaseObservableCollection(Of ELS_UmbestellungUIModel)
 End Class
 Public Class LieferantenUIModelCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of LieferantenAuswahlObjekt)
+    Inherits EvrovanUIModelBaseObservableCollection(Of LieferantenAuswahlObjekt)
 End Class
 
 Public Class ELS_UmbestellungUIModel
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
     Property NichtLieferbarColumn As String
     Property InColumn As String
@@ -254,9 +254,9 @@ Public Class ELS_UmbestellungUIModel
     ''' <summary>
     ''' VonLieferant and NachLieferant together form the key. Rows are looked up by this pair.
     ''' </summary>
-    <BelletraUIModel(DataField:="VonLieferant", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False, UniqueField:=False)> Public Property VonLieferant As Integer
-    <BelletraUIModel(DataField:="NachLieferant", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False, UniqueField:=False)> Public Property NachLieferant As Integer
+    <EvrovanUIModel(DataField:="VonLieferant", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False, UniqueField:=False)> Public Property VonLieferant As Integer
+    <EvrovanUIModel(DataField:="NachLieferant", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False, UniqueField:=False)> Public Property NachLieferant As Integer
 
-    <BelletraUIModel(DataField:="InBestellStapel")> Public Property InBestellStapel As Byte
+    <EvrovanUIModel(DataField:="InBestellStapel")> Public Property InBestellStapel As Byte
 
 End Class

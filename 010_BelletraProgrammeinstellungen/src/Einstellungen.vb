@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 Imports System.Data
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 Public Class Einstellungen
 #Region "ZahlungsziElTage"

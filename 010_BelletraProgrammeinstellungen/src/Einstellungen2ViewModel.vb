@@ -3,10 +3,10 @@ Option Explicit On
 Option Strict On
 Option Infer Off
 
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports System.Windows.Input
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis
 
 
 ''' <summary>
@@ -33,7 +33,7 @@ Public Class Einstellungen2ViewModel
             If (_CmdCreateTrigger2 Is Nothing) Then
                 _CmdCreateTrigger2 = New UiDelegateCommand(
                                     Sub(ByVal a As Object)
-                                        Dim aPa As New WPF.BelletraWpfAccessAufruf()
+                                        Dim aPa As New WPF.EvrovanWpfAccessAufruf()
                                         ' Create and delete call the same function and differ only
                                         ' in the Boolean second argument, True here. The trailing
                                         ' "╚" arguments are the same in all four calls.
@@ -54,7 +54,7 @@ Public Class Einstellungen2ViewModel
             If (_CmdDeleteTrigger2 Is Nothing) Then
                 _CmdDeleteTrigger2 = New UiDelegateCommand(
                                    Sub(ByVal a As Object)
-                                       Dim aPa As New WPF.BelletraWpfAccessAufruf()
+                                       Dim aPa As New WPF.EvrovanWpfAccessAufruf()
                                        ' Same call as the create command, but with False.
                                        aPa.RunFunctionWithArgs("GutscheineGeändertTrigger", False, "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚")
                                    End Sub)
@@ -72,7 +72,7 @@ Public Class Einstellungen2ViewModel
             If (_CmdCreateTrigger1 Is Nothing) Then
                 _CmdCreateTrigger1 = New UiDelegateCommand(
                                     Sub(ByVal a As Object)
-                                        Dim aPa As New WPF.BelletraWpfAccessAufruf()
+                                        Dim aPa As New WPF.EvrovanWpfAccessAufruf()
                                         ' Article trigger counterpart of CmdCreateTrigger2, using
                                         ' the same argument layout.
                                         aPa.RunFunctionWithArgs("ArtikelGeändertTrigger", True, "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚")
@@ -91,7 +91,7 @@ Public Class Einstellungen2ViewModel
             If (_CmdDeleteTrigger1 Is Nothing) Then
                 _CmdDeleteTrigger1 = New UiDelegateCommand(
                                    Sub(ByVal a As Object)
-                                       Dim aPa As New WPF.BelletraWpfAccessAufruf()
+                                       Dim aPa As New WPF.EvrovanWpfAccessAufruf()
                                        ' Removes the article trigger by passing False.
                                        aPa.RunFunctionWithArgs("ArtikelGeändertTrigger", False, "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚")
                                    End Sub)

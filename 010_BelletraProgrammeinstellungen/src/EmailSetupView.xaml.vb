@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 Imports System.Windows
 Imports System.Windows.Input
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 ''' <summary>
@@ -17,7 +17,7 @@ Public Class EmailSetupView
     Public Sub btnThunderboldPfadAuswählen_Click(sender As Object, e As RoutedEventArgs) Handles btnThunderboldPfadAuswählen.Click
         ' The current text is passed in with a start folder under the data path plus "CFG\" and a
         ' filter that offers only thunderbird.exe. Whatever SelectFile returns replaces the text.
-        txtThunderbirdPfad.Text = Basis.UtilDienst.SelectFile(txtThunderbirdPfad.Text, Basis.App.ProgPfad.DatenPfad & "CFG\", "Thunderbird|thunderbird.exe")
+        txtThunderbirdPfad.Text = Basis.UtilDienst.SelectFile(txtThunderbirdPfad.Text, Quatero.Basis.App.ProgPfad.DatenPfad & "CFG\", "Thunderbird|thunderbird.exe")
     End Sub
 
     Public Sub New()
@@ -34,7 +34,7 @@ Public Class EmailSetupView
             ' The stored value and the property are inverses despite sharing a name. With the
             ' default True, a stored True gives EmailMapiNichtVerwenden = False and a stored False
             ' gives True.
-            CType(DataContext, EmailSetupViewModel).EmailMapiNichtVerwenden = Not Basis.Vorgaben.VorgabeBool.GetVorgabewert("EmailMapiNichtVerwenden", True)
+            CType(DataContext, EmailSetupViewModel).EmailMapiNichtVerwenden = Not Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("EmailMapiNichtVerwenden", True)
             ' DataLoaded is set only after the initial assignment, so the setter does not write
             ' back while loading. Nothing here resets it once it is True.
             CType(DataContext, EmailSetupViewModel).DataLoaded = True
@@ -45,7 +45,7 @@ Public Class EmailSetupView
         If Not DataContext Is Nothing Then
             ' This writes the same inverted value the setter writes, so the stored flag matches
             ' the property even when the setter skipped saving.
-            Basis.Vorgaben.VorgabeBool.SaveVorgabewert("EmailMapiNichtVerwenden", Not CType(DataContext, EmailSetupViewModel).EmailMapiNichtVerwenden)
+            Quatero.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("EmailMapiNichtVerwenden", Not CType(DataContext, EmailSetupViewModel).EmailMapiNichtVerwenden)
         End If
     End Sub
 
@@ -55,7 +55,7 @@ End Class
 ''' ViewModel für Programmeinstellungen
 ''' </summary>
 Public Class EmailSetupViewModel
-    Inherits Basis.WPF.ViewModelNotifyPropertyChanged
+    Inherits Quatero.Basis.WPF.ViewModelNotifyPropertyChanged
 
     ''' <summary>
     ''' This gates saving in the EmailMapiNichtVerwenden setter. It is False until the view has
@@ -85,7 +85,7 @@ Public Class EmailSetupViewModel
                 ToggleControlsEnabled()
                 ' This stores the inverse of the property, as Loaded and Unloaded do. All three
                 ' inversions must stay in step or the setting flips on every load.
-                If DataLoaded Then Basis.Vorgaben.VorgabeBool.SaveVorgabewert("EmailMapiNichtVerwenden", Not value)
+                If DataLoaded Then Quatero.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("EmailMapiNichtVerwenden", Not value)
 
             End If
         End Set
@@ -213,9 +213,9 @@ Public Class EmailSetupViewModel
     ''' here.
     ''' </summary>
     Public Sub UpdateSMTPControls()
-        Dim result As Basis.Forms.BelletraMsgBoxResult = Basis.Forms.BelletraMsgBox.Show("Achtung, beim Auswählen eines neuen Profils, werden alle bereits hinterlegten Stammdaten überschrieben. Wollen Sie das Profil wirklich wechseln?", Basis.Forms.BelletraMsgBoxStyle.YesNo, "Profil ändern", "Profil beibehalten", "EmailSetupView", "SMTP Profil-Auswahl", "Hinweis")
+        Dim result As Quatero.Basis.Forms.EvrovanMsgBoxResult = Quatero.Basis.Forms.EvrovanMsgBox.Show("Achtung, beim Auswählen eines neuen Profils, werden alle bereits hinterlegten Stammdaten überschrieben. Wollen Sie das Profil wirklich wechseln?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Profil ändern", "Profil beibehalten", "EmailSetupView", "SMTP Profil-Auswahl", "Hinweis")
 
-        If result = Basis.Forms.BelletraMsgBoxResult.Yes Then
+        If result = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
             ' A name not listed below, including Nothing, changes nothing even after Yes. The
             ' names must match the combo values exactly.
             Select Case SelectedValueProfilauswahl
@@ -529,7 +529,7 @@ Public Class EmailSetupViewModel
     ''' Name: CmdSMTPTest
     ''' Type : ICommand
     ''' </summary>
-    Private _CmdSMTPTest As Basis.WPF.UiDelegateCommand
+    Private _CmdSMTPTest As Quatero.Basis.WPF.UiDelegateCommand
     ''' <summary>
     ''' Getter/Setter Befehl _CmdSMTPTest
     ''' Name: CmdSMTPTest
@@ -541,7 +541,7 @@ Public Class EmailSetupViewModel
             If DesignerProperties.GetIsInDesignMode(New DependencyObject()) Then Return Nothing
             ' The command is built once on first read and then reused. The lambda reads the
             ' properties when it executes, not when it is built.
-            If _CmdSMTPTest Is Nothing Then _CmdSMTPTest = New Basis.WPF.UiDelegateCommand(Sub(a)
+            If _CmdSMTPTest Is Nothing Then _CmdSMTPTest = New Quatero.Basis.WPF.UiDelegateCommand(Sub(a)
                                                                                                 ' All fields are copied into process-wide globals
                                                                                                 ' before sending, so the test uses the values
                                                                                                 ' currently in the model. Nothing here restores the
@@ -569,9 +569,9 @@ Public Class EmailSetupViewModel
                                                                                                 ' exception from sendSMTPMailEdit is not caught in
                                                                                                 ' this lambda.
                                                                                                 If b Then
-                                                                                                    Basis.WPF.BelletraWpfMsgBox.ShowOK("Die Testemail wurde erfolgreich versendet. Bitte prüfen Sie, ob im Posteingang Ihres Email-Programms die Test-Email angekommen ist.", "Test Email", Basis.WPF.BelletraWpfMsgBox.MsgBoxStyle.Information)
+                                                                                                    Quatero.Basis.WPF.EvrovanWpfMsgBox.ShowOK("Die Testemail wurde erfolgreich versendet. Bitte prüfen Sie, ob im Posteingang Ihres Email-Programms die Test-Email angekommen ist.", "Test Email", Quatero.Basis.WPF.EvrovanWpfMsgBox.MsgBoxStyle.Information)
                                                                                                 Else
-                                                                                                    Basis.WPF.BelletraWpfMsgBox.ShowOK("Fehler beim Versenden der Test-Email.", "Test Email", Basis.WPF.BelletraWpfMsgBox.MsgBoxStyle.Fehler)
+                                                                                                    Quatero.Basis.WPF.EvrovanWpfMsgBox.ShowOK("Fehler beim Versenden der Test-Email.", "Test Email", Quatero.Basis.WPF.EvrovanWpfMsgBox.MsgBoxStyle.Fehler)
                                                                                                 End If
 
                                                                                             End Sub)

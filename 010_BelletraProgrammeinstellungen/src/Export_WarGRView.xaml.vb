@@ -6,14 +6,14 @@ Imports Belletra.Programmeinstellungen.Schnittstellen
 Public Class Export_WarGRView
     Inherits Belletra.Programmeinstellungen.Schnittstellen.VorgabeViewControl
 
-    Private objExportvariante As Basis.Datenbank.SqlConnectResult
+    Private objExportvariante As Quatero.Basis.Datenbank.SqlConnectResult
     Public Sub New()
 
         ' Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()
 
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
-        objExportvariante = Basis.Datenbank.SQLConnect.GetDataEdit("SELECT DISTINCT Artikel_Export_WarGrMapping.ExportVariante FROM Artikel_Export_WarGrMapping")
+        objExportvariante = Quatero.Basis.Datenbank.SQLConnect.GetDataEdit("SELECT DISTINCT Artikel_Export_WarGrMapping.ExportVariante FROM Artikel_Export_WarGrMapping")
 
         ' DISTINCT lists each variant once; a Nothing result leaves the combo box empty.
         If objExportvariante IsNot Nothing Then

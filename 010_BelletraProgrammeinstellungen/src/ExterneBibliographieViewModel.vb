@@ -4,13 +4,13 @@ Imports System.Runtime.CompilerServices
 Imports System.Windows
 Imports System.Windows.Controls
 Imports System.Windows.Input
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.Registry
 Imports Belletra.Basis.Variables
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 Public Class ExterneBibliographieViewModel
     Inherits ViewModelNotifyPropertyChanged
@@ -276,7 +276,7 @@ Public Class ExterneBibliographieViewModel
         Dim aliste As New ExterneBiblioCollection
         For Each row As tblArtikel_Externe_Biblio.Artikel_Externe_BiblioRow In dtArtikelExterneBiblioTable.Rows
             Dim item As Artikel_Externe_BiblioUIModel
-            item = New Artikel_Externe_BiblioUIModel With {.BelletraUIModelList = aliste, .ProgID = row.ProgID, .BiblioTyp = row.BiblioTyp, .BiblioSortID = row.BiblioSortID, .SortID = row.SortID}
+            item = New Artikel_Externe_BiblioUIModel With {.EvrovanUIModelList = aliste, .ProgID = row.ProgID, .BiblioTyp = row.BiblioTyp, .BiblioSortID = row.BiblioSortID, .SortID = row.SortID}
             aliste.Add(item)
         Next
 
@@ -318,7 +318,7 @@ Public Class ExterneBibliographieViewModel
         ' The row is looked up with the key values passed along with the event, not with the
         ' item's current properties. If no row matches, the resulting exception is caught and
         ' the change does not reach the data table.
-        AddHandler aliste.ItemChanged, Sub(itemChanged As Artikel_Externe_BiblioUIModel, keys As BelletraUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
+        AddHandler aliste.ItemChanged, Sub(itemChanged As Artikel_Externe_BiblioUIModel, keys As EvrovanUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
                                            Try
                                                Dim row As tblArtikel_Externe_Biblio.Artikel_Externe_BiblioRow = _
                                                    dtArtikelExterneBiblioTable.FindByProgIDBiblioTypBiblioSortID(keys("ProgID").PropertyValue, keys("BiblioTyp").PropertyValue, keys("BiblioSortID").PropertyValue)
@@ -1059,7 +1059,7 @@ Public Class ExterneBibliographieViewModel
                     ' the other catalogue types are still processed when this method is called
                     ' from AddAllBiblioSettings.
                     If artikelRoot.Rows(0)("ProgID") = 0 And MitMeldung Then
-                        BelletraMsgBox.Show("Es sind keine Zugangsdaten eingetragen. Vorgang wird abgebrochen.", BelletraMsgBoxStyle.OkOnly, "Leerer Datensatz")
+                        EvrovanMsgBox.Show("Es sind keine Zugangsdaten eingetragen. Vorgang wird abgebrochen.", EvrovanMsgBoxStyle.ButtonOKOnly, "Leerer Datensatz")
                         Exit Select
                     End If
                     LfdNrKNV = artikelRoot.Rows(0)("SortID")
@@ -1080,7 +1080,7 @@ Public Class ExterneBibliographieViewModel
                 Dim artikelRoot = objArtikel_KOE_BiblioAdapter.GetData
                 If artikelRoot IsNot Nothing AndAlso artikelRoot.Rows.Count > 0 Then
                     If artikelRoot.Rows(0)("ProgID") = 0 And MitMeldung Then
-                        BelletraMsgBox.Show("Es sind keine Zugangsdaten eingetragen. Vorgang wird abgebrochen.", BelletraMsgBoxStyle.OkOnly, "Leerer Datensatz")
+                        EvrovanMsgBox.Show("Es sind keine Zugangsdaten eingetragen. Vorgang wird abgebrochen.", EvrovanMsgBoxStyle.ButtonOKOnly, "Leerer Datensatz")
                         Exit Select
                     End If
                     LfdNrKOE = artikelRoot.Rows(0)("SortID")
@@ -1102,7 +1102,7 @@ Public Class ExterneBibliographieViewModel
                 Dim artikelRoot = objArtikel_Bratavan_BiblioAdapter.GetData
                 If artikelRoot IsNot Nothing AndAlso artikelRoot.Rows.Count > 0 Then
                     If artikelRoot.Rows(0)("ProgID") = 0 And MitMeldung Then
-                        BelletraMsgBox.Show("Es sind keine Zugangsdaten eingetragen. Vorgang wird abgebrochen.", BelletraMsgBoxStyle.OkOnly, "Leerer Datensatz")
+                        EvrovanMsgBox.Show("Es sind keine Zugangsdaten eingetragen. Vorgang wird abgebrochen.", EvrovanMsgBoxStyle.ButtonOKOnly, "Leerer Datensatz")
                         Exit Select
                     End If
                     LfdNrBratavan = artikelRoot.Rows(0)("SortID")
@@ -1124,7 +1124,7 @@ Public Class ExterneBibliographieViewModel
                 Dim artikelRoot = objArtikel_Umbreit_BiblioAdapter.GetData
                 If artikelRoot IsNot Nothing AndAlso artikelRoot.Rows.Count > 0 Then
                     If artikelRoot.Rows(0)("ProgID") = 0 And MitMeldung Then
-                        BelletraMsgBox.Show("Es sind keine Zugangsdaten eingetragen. Vorgang wird abgebrochen.", BelletraMsgBoxStyle.OkOnly, "Leerer Datensatz")
+                        EvrovanMsgBox.Show("Es sind keine Zugangsdaten eingetragen. Vorgang wird abgebrochen.", EvrovanMsgBoxStyle.ButtonOKOnly, "Leerer Datensatz")
                         Exit Select
                     End If
                     LfdNrUmbreit = artikelRoot.Rows(0)("SortID")
@@ -1145,7 +1145,7 @@ Public Class ExterneBibliographieViewModel
                 Dim artikelRoot = objArtikel_VLB_BiblioAdapter.GetData
                 If artikelRoot IsNot Nothing AndAlso artikelRoot.Rows.Count > 0 Then
                     If artikelRoot.Rows(0)("ProgID") = 0 And MitMeldung Then
-                        BelletraMsgBox.Show("Es sind keine Zugangsdaten eingetragen. Vorgang wird abgebrochen.", BelletraMsgBoxStyle.OkOnly, "Leerer Datensatz")
+                        EvrovanMsgBox.Show("Es sind keine Zugangsdaten eingetragen. Vorgang wird abgebrochen.", EvrovanMsgBoxStyle.ButtonOKOnly, "Leerer Datensatz")
                         Exit Select
                     End If
                     LfdNrVLB = artikelRoot.Rows(0)("SortID")
@@ -1286,13 +1286,13 @@ Public Class ExterneBibliographieViewModel
     Public ReadOnly Property CmdRemove As ICommand
         Get
             If _CmdRemove Is Nothing Then
-                _CmdRemove = New UiDelegateCommand(Sub(currentDataGrid As BelletraDataGrid)
+                _CmdRemove = New UiDelegateCommand(Sub(currentDataGrid As EvrovanDataGrid)
                                                        If ListSelectedItem Is Nothing Then
                                                            MsgBox("Sie müssen eine Datensatz auswählen!", MsgBoxStyle.Information, "Belletra Programmeinstellungen - Hinweis")
                                                            Exit Sub
                                                        Else
-                                                           Dim result = BelletraMsgBox.Show("Soll der Datensatz wirklich gelöscht werden?", BelletraMsgBoxStyle.YesNoCancel, "Löschen", "Nicht löschen", "ProgEinstellungen", "BiblioListLöschen", "Externe Bibliographie Liste löschen Frage")
-                                                           If result = BelletraMsgBoxResult.Yes Then
+                                                           Dim result = EvrovanMsgBox.Show("Soll der Datensatz wirklich gelöscht werden?", EvrovanMsgBoxStyle.YesNoCancel, "Löschen", "Nicht löschen", "ProgEinstellungen", "BiblioListLöschen", "Externe Bibliographie Liste löschen Frage")
+                                                           If result = EvrovanMsgBoxResult.EvrovanYes Then
                                                                ' Removing the item raises ItemDeleted, which marks
                                                                ' the matching data row for deletion. Only the Yes
                                                                ' answer deletes. No and Cancel leave the list
@@ -1368,9 +1368,9 @@ Public Class ExterneBibliographieViewModel
                           Artikelimport.Verkehrsnummer = VKNrKNV
 
                           If Artikelimport.OpenDatabase() Then
-                              BelletraWpfMsgBox.ShowOK("Zugangsdaten erfolgreich getestet")
+                              EvrovanWpfMsgBox.ShowOK("Zugangsdaten erfolgreich getestet")
                           Else
-                              BelletraWpfMsgBox.ShowOK("Zugangsdaten fehlerhaft")
+                              EvrovanWpfMsgBox.ShowOK("Zugangsdaten fehlerhaft")
                           End If
                           Artikelimport.CloseDatabase()
                       End Sub)
@@ -1406,9 +1406,9 @@ Public Class ExterneBibliographieViewModel
                           Artikelimport.WebLogin = UserKOE
                           Artikelimport.WebPwd = PasswortKOE
                           If Artikelimport.OpenDatabase() Then
-                              BelletraWpfMsgBox.ShowOK("Zugangsdaten erfolgreich getestet")
+                              EvrovanWpfMsgBox.ShowOK("Zugangsdaten erfolgreich getestet")
                           Else
-                              BelletraWpfMsgBox.ShowOK("Zugangsdaten fehlerhaft")
+                              EvrovanWpfMsgBox.ShowOK("Zugangsdaten fehlerhaft")
                           End If
                           ' CloseDatabase is called whether or not the login succeeded.
                           Artikelimport.CloseDatabase()
@@ -1439,9 +1439,9 @@ Public Class ExterneBibliographieViewModel
                           Artikelimport.WebLogin = UserBratavan
                           Artikelimport.WebPwd = PasswortBratavan
                           If Artikelimport.OpenDatabase() Then
-                              BelletraWpfMsgBox.ShowOK("Zugangsdaten erfolgreich getestet")
+                              EvrovanWpfMsgBox.ShowOK("Zugangsdaten erfolgreich getestet")
                           Else
-                              BelletraWpfMsgBox.ShowOK("Zugangsdaten fehlerhaft")
+                              EvrovanWpfMsgBox.ShowOK("Zugangsdaten fehlerhaft")
                           End If
                           Artikelimport.CloseDatabase()
                       End Sub)
@@ -1463,10 +1463,10 @@ Public Class ExterneBibliographieViewModel
                           Artikelimport.WebLogin = UserUmbreit
                           Artikelimport.WebPwd = PasswortUmbreit
                           If Artikelimport.OpenDatabase() Then
-                              BelletraWpfMsgBox.ShowOK("Zugangsdaten erfolgreich getestet")
+                              EvrovanWpfMsgBox.ShowOK("Zugangsdaten erfolgreich getestet")
 
                           Else
-                              BelletraWpfMsgBox.ShowOK("Zugangsdaten fehlerhaft")
+                              EvrovanWpfMsgBox.ShowOK("Zugangsdaten fehlerhaft")
                           End If
                           Artikelimport.CloseDatabase()
                       End Sub)
@@ -1490,10 +1490,10 @@ Public Class ExterneBibliographieViewModel
                     ArtikelimportVLB.CDLogin = UserVLB
                     ArtikelimportVLB.CDPwd = PasswortVLB
                     If ArtikelimportVLB.OpenDatabase() Then
-                        BelletraWpfMsgBox.ShowOK("Zugangsdaten erfolgreich getestet")
+                        EvrovanWpfMsgBox.ShowOK("Zugangsdaten erfolgreich getestet")
 
                     Else
-                        BelletraWpfMsgBox.ShowOK("Zugangsdaten fehlerhaft")
+                        EvrovanWpfMsgBox.ShowOK("Zugangsdaten fehlerhaft")
                     End If
                     ArtikelimportVLB.CloseDatabase()
 

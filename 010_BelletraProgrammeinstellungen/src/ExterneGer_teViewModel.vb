@@ -1,8 +1,8 @@
 Imports Belletra.Kasse.Daten
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 Public Class ExterneGeräteViewModel
-    Inherits Belletra.Basis.WPF.ViewModelNotifyPropertyChanged
+    Inherits Quatero.Basis.WPF.ViewModelNotifyPropertyChanged
 
     ''' <summary>
     ''' The display collection is read once, when the view model is built.

@@ -3,13 +3,13 @@ Imports System.ComponentModel
 Imports System.Windows
 Imports System.Windows.Input
 Imports Belletra.ApiConnector
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Forms
 Imports Belletra.Basis.tblVorgabewerteBestellExportTableAdapters
 Imports Belletra.Basis.Variables
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.WPF
 
 ''' <summary>
 ''' View model for the FTP settings page of the wholesalers. The test and restore commands get the
@@ -59,9 +59,9 @@ Public Class FTP_AnabelViewModel
             Return tmpPhone.TestZugangsdaten()
         End If
         If tmpPhone.TestZugangsdaten() Then
-            BelletraWpfMsgBox.ShowOK("Verbindungstest über Bratavan Phone erfolgreich abgeschlossen", "", BelletraWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Green)
+            EvrovanWpfMsgBox.ShowOK("Verbindungstest über Bratavan Phone erfolgreich abgeschlossen", "", EvrovanWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Green)
         Else
-            BelletraWpfMsgBox.ShowOK("Verbindungstest über Bratavan Phone fehlgeschlagen", "", BelletraWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Red)
+            EvrovanWpfMsgBox.ShowOK("Verbindungstest über Bratavan Phone fehlgeschlagen", "", EvrovanWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Red)
         End If
         Return False
     End Function
@@ -151,7 +151,7 @@ Public Class FTP_AnabelViewModel
     ''' </summary>
     Private Sub TestZugangsdaten(ByVal parameter As String)
         If Not FtpStammdatenEingetragen Then
-            BelletraWpfMsgBox.ShowOK("Es wurden nicht alle notwendigen FTP Stammdaten eingetragen." & vbNewLine & "Verbindungstest wird abgebrochen.")
+            EvrovanWpfMsgBox.ShowOK("Es wurden nicht alle notwendigen FTP Stammdaten eingetragen." & vbNewLine & "Verbindungstest wird abgebrochen.")
             Return
         End If
 
@@ -162,9 +162,9 @@ Public Class FTP_AnabelViewModel
         tmpFTP.setUserName(Loginname)
         tmpFTP.SetPassword(Passwort)
         If tmpFTP.simpleConnectionTest() Then
-            BelletraWpfMsgBox.ShowOK($"Verbindungstest bei {parameter} erfolgreich abgeschlossen", "", BelletraWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Green)
+            EvrovanWpfMsgBox.ShowOK($"Verbindungstest bei {parameter} erfolgreich abgeschlossen", "", EvrovanWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Green)
         Else
-            BelletraWpfMsgBox.ShowOK($"Verbindungstest bei {parameter} fehlgeschlagen", "", BelletraWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Red)
+            EvrovanWpfMsgBox.ShowOK($"Verbindungstest bei {parameter} fehlgeschlagen", "", EvrovanWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Red)
 
         End If
 
@@ -185,9 +185,9 @@ Public Class FTP_AnabelViewModel
 
         Using tmpLiBraS As New LiBraSBiblio.clsUmbreitAPI
             If tmpLiBraS.TestZentrallagerOlaZugangsdaten(Umbreit_OLA_Benutzer, Umbreit_OLA_Passwort, Umbreit_OLA_VKN) Then
-                BelletraWpfMsgBox.ShowOK("Die Zugangsdaten für die OLA erfolgreich getestet.", "", BelletraWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Green)
+                EvrovanWpfMsgBox.ShowOK("Die Zugangsdaten für die OLA erfolgreich getestet.", "", EvrovanWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Green)
             Else
-                BelletraWpfMsgBox.ShowOK("Die Zugangsdaten für die OLA sind fehlerhaft", "", BelletraWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Red)
+                EvrovanWpfMsgBox.ShowOK("Die Zugangsdaten für die OLA sind fehlerhaft", "", EvrovanWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Red)
             End If
         End Using
     End Sub
@@ -225,13 +225,13 @@ Public Class FTP_AnabelViewModel
         ' Tested first, with the current login and password against the new host, so nothing is
         ' asked or changed if the new server refuses them.
         If Not tmpFTP.simpleConnectionTest() Then
-            BelletraWpfMsgBox.ShowOK("Der Zugang zum neuen FTP Server hat nicht funktioniert. Umstellung wird abgebrochen.", "Fehler", BelletraWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Red)
+            EvrovanWpfMsgBox.ShowOK("Der Zugang zum neuen FTP Server hat nicht funktioniert. Umstellung wird abgebrochen.", "Fehler", EvrovanWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Red)
             Exit Sub
         End If
 
 
         If Not chkBestellbuchV2 = True Then
-            If BelletraWpfMsgBox.ShowSimple($"Der neue FTP Server funktioniert nur mit dem neuen Bestellbuch.{vbNewLine}Neues Bestellbuch jetzt aktivieren?", "Bestellbuch V2 aktivieren", "Umstellung abbrechen", "Jetzt aktivieren") = BelletraWpfMsgBox.MsgBoxResult.msgboxresultRechterButton Then
+            If EvrovanWpfMsgBox.ShowSimple($"Der neue FTP Server funktioniert nur mit dem neuen Bestellbuch.{vbNewLine}Neues Bestellbuch jetzt aktivieren?", "Bestellbuch V2 aktivieren", "Umstellung abbrechen", "Jetzt aktivieren") = EvrovanWpfMsgBox.MsgBoxResult.msgboxresultRechterButton Then
                 chkBestellbuchV2_auf_1 = True
             Else
                 Exit Sub
@@ -239,7 +239,7 @@ Public Class FTP_AnabelViewModel
         End If
 
         If Not chkELSImportV2 = True Then
-            If BelletraWpfMsgBox.ShowSimple($"Das neue Bestellbuch funktioniert nur mit der neuen ELS Verarbeitung.{vbNewLine}Neue ELS Verarbeitung aktivieren?", "ELS V2 aktivieren", "Umstellung abbrechen", "Jetzt aktivieren") = BelletraWpfMsgBox.MsgBoxResult.msgboxresultRechterButton Then
+            If EvrovanWpfMsgBox.ShowSimple($"Das neue Bestellbuch funktioniert nur mit der neuen ELS Verarbeitung.{vbNewLine}Neue ELS Verarbeitung aktivieren?", "ELS V2 aktivieren", "Umstellung abbrechen", "Jetzt aktivieren") = EvrovanWpfMsgBox.MsgBoxResult.msgboxresultRechterButton Then
                 chkELSImportV2_auf_1 = True
             Else
                 Exit Sub
@@ -247,7 +247,7 @@ Public Class FTP_AnabelViewModel
         End If
 
         If drBestellprofile Is Nothing Then
-            BelletraWpfMsgBox.ShowOK("Kein Könemann Bestellprofil gefunden. Umstellung wird abgebrochen. Bitte ExampleSoft Informieren!", "Fehler", BelletraWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Red)
+            EvrovanWpfMsgBox.ShowOK("Kein Könemann Bestellprofil gefunden. Umstellung wird abgebrochen. Bitte ExampleSoft Informieren!", "Fehler", EvrovanWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Red)
             Exit Sub
         End If
 
@@ -255,10 +255,10 @@ Public Class FTP_AnabelViewModel
         Dim strVKN As String = drBestellprofile.VN_Eigen
         ' The code treats this value as "traffic number not stored" and stops the switch.
         If strVKN = "99999" Then
-            BelletraWpfMsgBox.ShowOK("Die Verkehrsnummer im Könemann Bestellprofil ist nicht hinterlegt. Umstellung wird abgebrochen!", "Fehler", BelletraWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Red)
+            EvrovanWpfMsgBox.ShowOK("Die Verkehrsnummer im Könemann Bestellprofil ist nicht hinterlegt. Umstellung wird abgebrochen!", "Fehler", EvrovanWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Red)
             Exit Sub
         ElseIf strVKN <> Loginname Then
-            BelletraWpfMsgBox.ShowOK($"Hinweis: Die Verkehrsnummer im Könemann Bestellprofil {strVKN} weicht vom FTP Benutzer {Loginname} ab. Eventuelle Korrektur notwendig!")
+            EvrovanWpfMsgBox.ShowOK($"Hinweis: Die Verkehrsnummer im Könemann Bestellprofil {strVKN} weicht vom FTP Benutzer {Loginname} ab. Eventuelle Korrektur notwendig!")
         End If
 
 
@@ -279,11 +279,11 @@ Public Class FTP_AnabelViewModel
         End If
 
         If Not PhoneAPI_Aktiv = True Then
-            If BelletraWpfMsgBox.ShowSimple($"Der neue FTP Server kann nur noch ELS Abruf aber keine Bestellung.{vbNewLine}Neue Bestell-Schnittstelle aktivieren?", "Phone API aktivieren", "Umstellung abbrechen", "Jetzt aktivieren") = BelletraWpfMsgBox.MsgBoxResult.msgboxresultRechterButton Then
+            If EvrovanWpfMsgBox.ShowSimple($"Der neue FTP Server kann nur noch ELS Abruf aber keine Bestellung.{vbNewLine}Neue Bestell-Schnittstelle aktivieren?", "Phone API aktivieren", "Umstellung abbrechen", "Jetzt aktivieren") = EvrovanWpfMsgBox.MsgBoxResult.msgboxresultRechterButton Then
                 ' Tested without a message box, so only the abort message below is shown on
                 ' failure. With False the real test result is returned.
                 If Not TestBratavanPhone(False) Then
-                    BelletraWpfMsgBox.ShowOK("Der Phone-Zugang für Könemann funktioniert leider nicht. Umstellung wird abgebrochen", "Fehler", BelletraWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Red)
+                    EvrovanWpfMsgBox.ShowOK("Der Phone-Zugang für Könemann funktioniert leider nicht. Umstellung wird abgebrochen", "Fehler", EvrovanWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Red)
                     Exit Sub
                 Else
                     PhoneAPI_on_1 = True
@@ -320,7 +320,7 @@ Public Class FTP_AnabelViewModel
             End If
         End If
 
-        BelletraWpfMsgBox.ShowOK($"Der neue Bestellserver von Könemann wurde erfolgreich aktiviert.{vbNewLine}Alle Zugangsdaten wurden getestet und funktionieren.", "PERFEKT", BelletraWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Green)
+        EvrovanWpfMsgBox.ShowOK($"Der neue Bestellserver von Könemann wurde erfolgreich aktiviert.{vbNewLine}Alle Zugangsdaten wurden getestet und funktionieren.", "PERFEKT", EvrovanWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Green)
 
         ' The support ticket is sent only outside the debugger and not on a developer machine.
         If Not Debugger.IsAttached AndAlso GlobalVar.isEntwicklerPC = False Then
@@ -339,7 +339,7 @@ Public Class FTP_AnabelViewModel
     ''' keep their values.
     ''' </summary>
     Private Sub StandardwerteWiederherstellen(ByVal parameter As String)
-        If BelletraMsgBox.Show("Sind Sie sicher, dass die Standardwerte gesetzt werden sollen? Die bisherige Konfiguration wird dadurch eventuell überschrieben und ist nicht wiederherstellbar.", BelletraMsgBoxStyle.msgboxstyleOKCancel, "Standardwerte wiederherstellen", "Abbrechen", "ProgEinstellungen", "VLBTIXView", "Standardwerte setzen") = BelletraMsgBoxResult.msgboxresultOK Then
+        If EvrovanMsgBox.Show("Sind Sie sicher, dass die Standardwerte gesetzt werden sollen? Die bisherige Konfiguration wird dadurch eventuell überschrieben und ist nicht wiederherstellbar.", EvrovanMsgBoxStyle.msgboxstyleOKCancel, "Standardwerte wiederherstellen", "Abbrechen", "ProgEinstellungen", "VLBTIXView", "Standardwerte setzen") = EvrovanMsgBoxResult.msgboxresultOK Then
             Select Case parameter
                 Case "Anabel"
                     Hostname = "transfer03.anabel.de"

@@ -31,7 +31,7 @@ Public Class FTP_IBU_GelbeSeitenView
         If context IsNot Nothing Then
             If context.FTP_GelbeSeiten_DateiFilter = "" Then context.FTP_GelbeSeiten_DateiFilter = "gelbe"
             If context.FTP_GelbeSeiten_ServerPfad = "" Then context.FTP_GelbeSeiten_ServerPfad = "service/gelbe_seiten"
-            If context.FTP_GelbeSeiten_Lokal_Pfad = "" Then context.FTP_GelbeSeiten_Lokal_Pfad = Basis.App.ProgPfad.DatenPfad & "GelbeSeiten\"
+            If context.FTP_GelbeSeiten_Lokal_Pfad = "" Then context.FTP_GelbeSeiten_Lokal_Pfad = Quatero.Basis.App.ProgPfad.DatenPfad & "GelbeSeiten\"
         End If
     End Sub
 

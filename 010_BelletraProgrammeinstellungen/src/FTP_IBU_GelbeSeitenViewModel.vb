@@ -1,10 +1,10 @@
 Imports System.Net, System.Threading.Tasks
 Imports System.Windows
 Imports LibrasFTPDLL
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
 Imports Belletra.Basis.Variables.GlobalVar
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 ''' <summary>
@@ -219,7 +219,7 @@ Public Class FTP_IBU_GelbeSeitenViewModel
         ' All three login values must be present before a client is created. The filter and local
         ' path are not checked.
         If FtpStammdatenEingetragen = False Then
-            BelletraWpfMsgBox.ShowOK("Es wurden nicht alle notwendigen FTP Stammdaten eingetragen." & vbNewLine & "Verbindungstest wird abgebrochen.")
+            EvrovanWpfMsgBox.ShowOK("Es wurden nicht alle notwendigen FTP Stammdaten eingetragen." & vbNewLine & "Verbindungstest wird abgebrochen.")
             Exit Sub
         End If
 
@@ -232,9 +232,9 @@ Public Class FTP_IBU_GelbeSeitenViewModel
 
         ' Only a pass or fail result is used; the user sees one of two messages.
         If ftp.simpleConnectionTest Then
-            BelletraWpfMsgBox.ShowOK("Verbindungstest bei VLB Preisreferenz erfolgreich abgeschlossen")
+            EvrovanWpfMsgBox.ShowOK("Verbindungstest bei VLB Preisreferenz erfolgreich abgeschlossen")
         Else
-            BelletraWpfMsgBox.ShowOK("Verbindungstest bei VLB Preisreferenz fehlgeschlagen")
+            EvrovanWpfMsgBox.ShowOK("Verbindungstest bei VLB Preisreferenz fehlgeschlagen")
         End If
 
     End Sub

@@ -1,5 +1,5 @@
 Imports System.Windows.Threading
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports BelleTra.Programmeinstellungen.Schnittstellen
 Imports FTPLibraries
 

@@ -1,7 +1,7 @@
 Imports Belletra.Basis.Variables
 
 Public Class Fibu_2ViewModel
-    Inherits Belletra.Basis.WPF.ViewModelNotifyPropertyChanged
+    Inherits Quatero.Basis.WPF.ViewModelNotifyPropertyChanged
 
     Private _AltesDatev As Boolean
 
@@ -18,7 +18,7 @@ Public Class Fibu_2ViewModel
             End If
             SetAndNotify(_AltesDatev, value, Function() Me.AltesDatev)
             If value = True Then
-                Belletra.Basis.Vorgaben.Vorgabe.SaveVorgabewert("FiBu_Export_Format", "1", "1")
+                Quatero.Basis.Vorgaben.Vorgabe.SaveVorgabewert("FiBu_Export_Format", "1", "1")
             End If
         End Set
     End Property
@@ -29,12 +29,12 @@ Public Class Fibu_2ViewModel
         Set(ByVal value As Boolean)
             If value = True Then
                 If Not GlobalVar.DotNetAktiv_Kasse Then
-                    Belletra.Basis.WPF.BelletraWpfMsgBox.Show("", "", "Kann nicht aktiviert werden, weil Sie noch die alte Kasse verwenden.", "Kasse wechseln", "OK")
+                    Quatero.Basis.WPF.EvrovanWpfMsgBox.Show("", "", "Kann nicht aktiviert werden, weil Sie noch die alte Kasse verwenden.", "Kasse wechseln", "OK")
                     SetAndNotify(_NeuesDatev, False, Function() Me.NeuesDatev)
                     Me.AltesDatev = True
                 Else
                     SetAndNotify(_NeuesDatev, value, Function() Me.NeuesDatev)
-                    Belletra.Basis.Vorgaben.Vorgabe.SaveVorgabewert("FiBu_Export_Format", "2", "1")
+                    Quatero.Basis.Vorgaben.Vorgabe.SaveVorgabewert("FiBu_Export_Format", "2", "1")
                 End If
             Else
                 SetAndNotify(_NeuesDatev, value, Function() Me.NeuesDatev)

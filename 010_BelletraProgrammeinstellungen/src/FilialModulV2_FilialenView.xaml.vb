@@ -1,8 +1,8 @@
 Imports System.Windows
 Imports System.Windows.Input
 Imports System.Windows.Controls
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.WPF
 Imports BelleTra.Adressen.Allgemein.Helper
 Imports BelleTra.Adressen.ViewModels
 Imports Belletra.Programmeinstellungen.Schnittstellen
@@ -23,12 +23,12 @@ Public Class FilialModulV2_FilialenView
 
     Private Sub FilialModul2AktivChckBox_Checked(sender As Object, e As RoutedEventArgs)
         If Not Loading Then
-            Dim len = BelletraWpfMsgBox.Show("FilialModulV2_FilialenView", "FilialModulV2_aktiv_Sicherheitsabfrage", String.Format("FilialModulV2 ermöglichen{0}ACHTUNG: Diese Modul darf nicht parallel mit dem alten Filialmodul aktiv sein.{1}Bei Änderung der Einstellungen können auch Werte aus dem alten Filialmodul betroffen sein.", vbCrLf, vbCrLf), "FilialmodulV2 aktiv schalten", "Wirklich aktiv schalten", "Nicht aktiv schalten")
+            Dim len = EvrovanWpfMsgBox.Show("FilialModulV2_FilialenView", "FilialModulV2_aktiv_Sicherheitsabfrage", String.Format("FilialModulV2 ermöglichen{0}ACHTUNG: Diese Modul darf nicht parallel mit dem alten Filialmodul aktiv sein.{1}Bei Änderung der Einstellungen können auch Werte aus dem alten Filialmodul betroffen sein.", vbCrLf, vbCrLf), "FilialmodulV2 aktiv schalten", "Wirklich aktiv schalten", "Nicht aktiv schalten")
             If len = BelletraWpfMsgBoxResult.Yes Then
                 ' Upper-casing the entry makes the password check ignore case.
-                Dim checkpassword = BelletraEingabeBox.ShowPasswordEingabe("Bitte das Aktivierungs-Kennwort eintragen", "Bestellbuch Aktivierungs-Kennwort", "").ToUpper()
+                Dim checkpassword = EvrovanEingabeBox.ShowPasswordEingabe("Bitte das Aktivierungs-Kennwort eintragen", "Bestellbuch Aktivierungs-Kennwort", "").ToUpper()
                 If checkpassword <> "AKTIVIERUNGSKENNWORT_PLATZHALTER" Then
-                    BelletraWpfMsgBox.ShowOK(String.Format("Das Aktivierungs-Kennwort ist nicht korrekt.{0}Aktivierung wird abgebrochen", vbCrLf))
+                    EvrovanWpfMsgBox.ShowOK(String.Format("Das Aktivierungs-Kennwort ist nicht korrekt.{0}Aktivierung wird abgebrochen", vbCrLf))
                     If DataContext IsNot Nothing Then
                         ' Clearing the bound property unchecks the box, which raises Unchecked
                         ' rather than this handler again.

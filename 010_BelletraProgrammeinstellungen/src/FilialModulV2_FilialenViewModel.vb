@@ -3,11 +3,11 @@ Imports System.Data.DataRowView
 Imports System.Data.SqlClient
 Imports System.Windows
 Imports System.Windows.Input
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.WPF
-Imports Belletra.Basis.WPF.BelletraUIModelBase
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.WPF
+Imports Quatero.Basis.WPF.EvrovanUIModelBase
 Imports Belletra.Basis.tbl_FilialModul2_Filialen
 Imports Belletra.Basis.tbl_FilialModul2_Filialverbund
 
@@ -395,15 +395,15 @@ Public Class FilialModulV2_FilialenViewModel
         Get
             ' The command parameter is the grid, which may be Nothing. The row is removed only
             ' after the delete button is confirmed.
-            If _CmdRemove Is Nothing Then _CmdRemove = New UiDelegateCommand(Sub(currentDataGrid As BelletraDataGrid)
+            If _CmdRemove Is Nothing Then _CmdRemove = New UiDelegateCommand(Sub(currentDataGrid As EvrovanDataGrid)
                     If SelectedFilialItem Is Nothing Then
                         MsgBox("Sie müssen eine Filiale auswählen!", MsgBoxStyle.Information, "Belletra Programmeinstellungen - Hinweis")
                     End If
                     If SelectedFilialItem IsNot Nothing Then
 
-                        Dim result As Basis.Forms.BelletraMsgBoxResult = Basis.Forms.BelletraMsgBox.Show("Soll die Filiale (" & Trim(UtilString.NZ(SelectedFilialItem.AdressNrIntern)) & ", " & Trim(UtilString.NZ(SelectedFilialItem.Name)) & ") gelöscht werden?",
-                                                                Basis.Forms.BelletraMsgBoxStyle.BtnDelete_BtnNotDelete_Ico_Question, "Löschen", "Nicht Löschen", "ProgEinstellungen", "TextLöschen", "Text löschen Frage")
-                        If result = Basis.Forms.BelletraMsgBoxResult.Btn1_Deleted Then
+                        Dim result As Quatero.Basis.Forms.EvrovanMsgBoxResult = Quatero.Basis.Forms.EvrovanMsgBox.Show("Soll die Filiale (" & Trim(UtilString.NZ(SelectedFilialItem.AdressNrIntern)) & ", " & Trim(UtilString.NZ(SelectedFilialItem.Name)) & ") gelöscht werden?",
+                                                                Quatero.Basis.Forms.EvrovanMsgBoxStyle.BtnDelete_BtnNotDelete_Ico_Question, "Löschen", "Nicht Löschen", "ProgEinstellungen", "TextLöschen", "Text löschen Frage")
+                        If result = Quatero.Basis.Forms.EvrovanMsgBoxResult.Btn1_Deleted Then
                             ' The database row is removed by the ItemDeleted handler attached in
                             ' New, not here.
                             FilialenListe.Remove(SelectedFilialItem)
@@ -565,7 +565,7 @@ Public Class FilialModulV2_FilialenViewModel
             ' is not used.
             Dim connString As String = VorgabeStr.GetVorgabewert("FilialMod2_ZentralFilialeConnectionString", "")
             If String.IsNullOrWhiteSpace(connString) Then
-                BelletraWpfMsgBox.ShowSimple("Kein Connectionstring angegeben.", "Fehlender Connectionstring", "OK")
+                EvrovanWpfMsgBox.ShowSimple("Kein Connectionstring angegeben.", "Fehlender Connectionstring", "OK")
                 Return
             End If
 
@@ -637,7 +637,7 @@ Public Class FilialModulV2_FilialenViewModel
                     Next
 
                 Else
-                    BelletraWpfMsgBox.ShowSimple("Keine Daten zur Übernahme gefunden.", "Filialdaten übernehmen", "OK")
+                    EvrovanWpfMsgBox.ShowSimple("Keine Daten zur Übernahme gefunden.", "Filialdaten übernehmen", "OK")
 
                 End If
 
@@ -645,7 +645,7 @@ Public Class FilialModulV2_FilialenViewModel
             Catch ex As Exception
 
                 Logging.Alert(Logging.LibrasModul.FilialModulV2, "Probleme bei Datenübernahme von Filialdaten", ex)
-                BelletraWpfMsgBox.ShowSimple($"Ausnahme bei Verbindung zur externen Datenbank.{vbCrLf}Es konnten keine Daten übernommen werden.{vbCrLf}Details im Prorammlog.", "Filialdaten übernehmen", "OK")
+                EvrovanWpfMsgBox.ShowSimple($"Ausnahme bei Verbindung zur externen Datenbank.{vbCrLf}Es konnten keine Daten übernommen werden.{vbCrLf}Details im Prorammlog.", "Filialdaten übernehmen", "OK")
 
             End Try
 

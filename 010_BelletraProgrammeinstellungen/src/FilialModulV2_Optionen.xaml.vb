@@ -2,11 +2,11 @@ Option Explicit On
 Option Strict On
 
 Imports System.Windows
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datenbank
 Imports Belletra.Basis.Variables
-Imports Belletra.Basis.Vorgaben
+Imports Quatero.Basis.Vorgaben
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 ''' <summary>
@@ -32,7 +32,7 @@ Dim blnVorgInteressensabgleich As Boolean = VorgabeBool.GetVorgabewert("FILIALMO
 If InteressensabgleichAktivierenChkbox.IsChecked And Not blnVorgInteressensabgleich Then
 'check: wurde Filiale bereits festgelegt
 If intFiliale = 0 Then
-	WPF.BelletraWpfMsgBox.ShowSimple("Bitte zuerst die vorgebende Filaile festlegen.", "Interessensabgleich aktivieren", "OK")
+	WPF.EvrovanWpfMsgBox.ShowSimple("Bitte zuerst die vorgebende Filaile festlegen.", "Interessensabgleich aktivieren", "OK")
 	' Unchecking the box keeps interest syncing off until a setting branch is
 	' chosen.
 	InteressensabgleichAktivierenChkbox.IsChecked = False
@@ -43,7 +43,7 @@ Else
 	' With no local entries, no prompt appears, and nothing is saved or requested
 	' from this method.
 	If iDaten > 0 Then
-		Dim iResult As Integer = WPF.BelletraWpfMsgBox.Show("ProgrammEinstellungen", "InteressenLoeschen",
+		Dim iResult As Integer = WPF.EvrovanWpfMsgBox.Show("ProgrammEinstellungen", "InteressenLoeschen",
 															 "Aktuelle Interessensdaten löschen?" & vbNewLine &
 															 "Es sind lokal bereits Interessenseinträge vorhanden." & vbNewLine &
 															 "Diese sollten vor dem aktivieren gelöscht werden, da es sonst Filialweit zu falschen Einträgen kommen könnte!",
@@ -52,7 +52,7 @@ Else
 
 		' The first option deletes the local entries. If the deletion fails, the
 		' box is unchecked again and the setting stays off.
-		If iResult.Equals(WPF.BelletraWpfMsgBox.DialogMsgResult.Erste_Option) Then
+		If iResult.Equals(WPF.EvrovanWpfMsgBox.DialogMsgResult.Erste_Option) Then
 			If Not AdressenInteressenLoeschen() Then
 				InteressensabgleichAktivierenChkbox.IsChecked = False
 			Else
@@ -64,14 +64,14 @@ Else
 				Call InteressensbaumAnfordern()
 			End If
 
-		ElseIf iResult.Equals(WPF.BelletraWpfMsgBox.DialogMsgResult.Zweite_Option) Then
+		ElseIf iResult.Equals(WPF.EvrovanWpfMsgBox.DialogMsgResult.Zweite_Option) Then
 			' Keeping the entries needs a second confirmation. Any answer other
 			' than the first option unchecks the box.
-			Dim iWarnWahl As Integer = WPF.BelletraWpfMsgBox.Show("ProgrammEinstellungen", "InteressenLoeschenWarnung",
+			Dim iWarnWahl As Integer = WPF.EvrovanWpfMsgBox.Show("ProgrammEinstellungen", "InteressenLoeschenWarnung",
 															 "Möchten Sie wirklich die lokal gespeicherten Interessen beibehalten?" & vbNewLine &
 															 "Wenn der Interessensbaum nicht kompatibel ist, kann dies in allen Filialen zu falschen Interessenseinträgen führen.",
 															  "Warnung", "Ja, wirklich behalten", "Nein, abbrechen")
-			If iWarnWahl = WPF.BelletraWpfMsgBox.DialogMsgResult.Erste_Option Then
+			If iWarnWahl = WPF.EvrovanWpfMsgBox.DialogMsgResult.Erste_Option Then
 				' This log entry records that syncing was switched on while local
 				' entries were kept.
 				Logging.Info(Logging.LibrasModul.FilialModul_V2, "Bentutzer hat trotz Warnung bestehende Interessen vor Aktivierung des Interessensabgleichs nicht gelöscht!")
@@ -159,11 +159,11 @@ Dim sSql As String = "TRUNCATE TABLE [AdressenInteressen Neu]"
 SQLConnect.RunSql(sSql, True, True, 30)
 sSql = "TRUNCATE TABLE AdressenInteressen_Neu_Log"
 SQLConnect.RunSql(sSql, True, True, 30)
-WPF.BelletraWpfMsgBox.ShowSimple("AdressenInteressen bereinigt.", "AdressenInteressen bereinigen")
+WPF.EvrovanWpfMsgBox.ShowSimple("AdressenInteressen bereinigt.", "AdressenInteressen bereinigen")
 blnDone = True
 Catch ex As Exception
 Logging.Alert(Logging.LibrasModul.FilialModul_V2, "Fehler bei Tabellenbereinigung AdressenInteressen", ex)
-WPF.BelletraWpfMsgBox.ShowSimple("AdressenInteressen konnten nicht bereinigt werden!" & _
+WPF.EvrovanWpfMsgBox.ShowSimple("AdressenInteressen konnten nicht bereinigt werden!" & _
 vbNewLine & "Bitte kontaktieren Sie den Musterfirma Support.", "AdressenInteressen bereinigen")
 End Try
 Return blnDone
@@ -272,19 +272,19 @@ End Class
 End Class
 
 Public Class FilialModulV2_FilialCollection
-    Inherits WPF.BelletraUIModelBaseObservableCollection(Of FilialModulV2_FilialenUIModel)
+    Inherits WPF.EvrovanUIModelBaseObservableCollection(Of FilialModulV2_FilialenUIModel)
 
 End Class
 ''' <summary>
 ''' Zusammenschlüsse Zuordnungen Filialen
 ''' </summary>
 Public Class FilialModulV2_FilialenUIModel
-    Inherits WPF.BelletraUIModelBase
+    Inherits WPF.EvrovanUIModelBase
 
 ''' <summary>
 ''' FilialID is the primary key and may be neither null nor empty.
 ''' </summary>
-<BelletraUIModelAttribute(DataField:="FilialID", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
+<EvrovanUIModelAttribute(DataField:="FilialID", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
 Public Property FilialID() As Integer
         Set(ByVal value As Integer)
             SetAndNotify(_FilialID, value, Function() FilialID)
@@ -299,7 +299,7 @@ Private _FilialID As Integer
 ''' Name/Bezeichnung der Filiale aus Adressen
 ''' </summary>
 ''' <returns></returns>
-<BelletraUIModelAttribute(DataField:="Name", MaxStringLength:=150)>
+<EvrovanUIModelAttribute(DataField:="Name", MaxStringLength:=150)>
 Public Property Name As String
 Set(value As String)
 SetAndNotify(_Name, value, Function() Name)
@@ -315,7 +315,7 @@ Private _Name As String
 ''' Interne Adressnummer der Filiale
 ''' </summary>
 ''' <returns></returns>
-<BelletraUIModelAttribute(DataField:="AdressNrIntern")>
+<EvrovanUIModelAttribute(DataField:="AdressNrIntern")>
 Public Property AdressNrIntern() As Integer
 Set(ByVal value As Integer)
 SetAndNotify(_AdressNrIntern, value, Function() AdressNrIntern)
@@ -349,7 +349,7 @@ End Sub
 ''' FilialverbundAdresse-ID  (HauptAdressNr) dieser Adresse im Filialverbund 
 ''' </summary>
 ''' <returns></returns>
-<BelletraUIModelAttribute(DataField:="FilialverbundAdressID")>
+<EvrovanUIModelAttribute(DataField:="FilialverbundAdressID")>
 Public Property FilialverbundAdressID() As Integer
 Set(ByVal value As Integer)
 SetAndNotify(_FilialverbundAdressID, value, Function() FilialverbundAdressID)
@@ -365,7 +365,7 @@ Private _FilialverbundAdressID As Integer
 ''' Adressdaten Lieferanten senden/empfangen
 ''' </summary>
 ''' <returns></returns>
-<BelletraUIModelAttribute(DataField:="isAdressdatenLieferantenSenden")>
+<EvrovanUIModelAttribute(DataField:="isAdressdatenLieferantenSenden")>
 Public Property isAdressdatenLieferantenSenden() As Boolean
 Set(ByVal value As Boolean)
 SetAndNotify(_isAdressdatenLieferantenSenden, value, Function() isAdressdatenLieferantenSenden)
@@ -381,7 +381,7 @@ Private _isAdressdatenLieferantenSenden As Boolean
 ''' Adressdaten Kunden senden/empfangen
 ''' </summary>
 ''' <returns></returns>
-<BelletraUIModelAttribute(DataField:="isAdressdatenKundenSenden")>
+<EvrovanUIModelAttribute(DataField:="isAdressdatenKundenSenden")>
 Public Property isAdressdatenKundenSenden() As Boolean
 Set(ByVal value As Boolean)
 SetAndNotify(_isAdressdatenKundenSenden, value, Function() isAdressdatenKundenSenden)
@@ -397,7 +397,7 @@ Private _isAdressdatenKundenSenden As Boolean
 ''' Adressdaten Personal senden/empfangen
 ''' </summary>
 ''' <returns></returns>
-<BelletraUIModelAttribute(DataField:="isAdressdatenPersonalSenden")>
+<EvrovanUIModelAttribute(DataField:="isAdressdatenPersonalSenden")>
 Public Property isAdressdatenPersonalSenden() As Boolean
 Set(ByVal value As Boolean)
 SetAndNotify(_isAdressdatenPersonalSenden, value, Function() isAdressdatenPersonalSenden)
@@ -412,7 +412,7 @@ Private _isAdressdatenPersonalSenden As Boolean
 ''' Artikeldaten senden/empfangen
 ''' </summary>
 ''' <returns></returns>
-<BelletraUIModelAttribute(DataField:="isArtikeldatenSenden")>
+<EvrovanUIModelAttribute(DataField:="isArtikeldatenSenden")>
 Public Property isArtikeldatenSenden() As Boolean
 Set(ByVal value As Boolean)
 SetAndNotify(_isArtikeldatenSenden, value, Function() isArtikeldatenSenden)
@@ -427,7 +427,7 @@ Private _isArtikeldatenSenden As Boolean
 ''' Adresse beim Zusammenschl. anderer Filialen als Rechnungskunde verwenden
 ''' </summary>
 ''' <returns></returns>
-<BelletraUIModelAttribute(DataField:="isRechnungskunde")>
+<EvrovanUIModelAttribute(DataField:="isRechnungskunde")>
 Public Property isRechnungskunde() As Boolean
 Set(ByVal value As Boolean)
 SetAndNotify(_isRechnungskunde, value, Function() isRechnungskunde)
@@ -442,7 +442,7 @@ Private _isRechnungskunde As Boolean
 ''' Adresse beim Zusammenschl. anderer Filialen als Lieferkunde verwenden
 ''' </summary>
 ''' <returns></returns>
-<BelletraUIModelAttribute(DataField:="isLieferscheinkunde")>
+<EvrovanUIModelAttribute(DataField:="isLieferscheinkunde")>
 Public Property isLieferscheinKunde() As Boolean
 Set(ByVal value As Boolean)
 SetAndNotify(_isLieferscheinkunde, value, Function() isLieferscheinKunde)
@@ -457,7 +457,7 @@ Private _isLieferscheinkunde As Boolean
 ''' Ist eigene Körperschaft bei Filialmodul 2.0
 ''' </summary>
 ''' <returns></returns>
-<BelletraUIModelAttribute(DataField:="isEigeneKoerperschaft")>
+<EvrovanUIModelAttribute(DataField:="isEigeneKoerperschaft")>
 Public Property isEigeneKoerperschaft() As Boolean
 Set(ByVal value As Boolean)
 SetAndNotify(_isEigeneKoerperschaft, value, Function() isEigeneKoerperschaft)

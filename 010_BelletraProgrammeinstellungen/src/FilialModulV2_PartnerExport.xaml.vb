@@ -1,5 +1,5 @@
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.WPF
 
 Imports System
 Imports System.Windows.Input

@@ -1,5 +1,5 @@
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.WPF
 
 Imports System.ComponentModel
 Imports System.Windows
@@ -58,7 +58,7 @@ Public Class FilialModulV2_PartnerExportDataModel
             'Test, ob alle FTP Daten eingetragen sind
             '----------------------------------------
             If Not FtpStammdatenEingetragen() Then
-                BelletraWpfMsgBox.ShowOK(String.Format("Es wurden nicht alle notwendigen FTP Stammdaten eingetragen.{0}Verbindungstest wird abgebrochen.", vbCrLf))
+                EvrovanWpfMsgBox.ShowOK(String.Format("Es wurden nicht alle notwendigen FTP Stammdaten eingetragen.{0}Verbindungstest wird abgebrochen.", vbCrLf))
                 Exit Sub
             End If
 
@@ -88,9 +88,9 @@ Public Class FilialModulV2_PartnerExportDataModel
             Dim ret As Boolean = LibrasFTP.simpleConnectionTest()
 
             If ret = True Then
-                BelletraWpfMsgBox.ShowOK("Verbindungstest für PartnerExport/Import erfolgreich abgeschlossen", "", BelletraWpfMsgBox.MsgBoxStyle.Information)
+                EvrovanWpfMsgBox.ShowOK("Verbindungstest für PartnerExport/Import erfolgreich abgeschlossen", "", EvrovanWpfMsgBox.MsgBoxStyle.Information)
             Else
-                BelletraWpfMsgBox.ShowOK("Verbindungstest für PartnerExport/Import fehlgeschlagen", "", BelletraWpfMsgBox.MsgBoxStyle.Error_)
+                EvrovanWpfMsgBox.ShowOK("Verbindungstest für PartnerExport/Import fehlgeschlagen", "", EvrovanWpfMsgBox.MsgBoxStyle.Error_)
             End If
 
         End Sub

@@ -2,10 +2,10 @@ Imports System.ComponentModel
 Imports System.Windows.Controls
 Imports System.Windows.Input
 Imports System.Windows.Forms.Design
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.WPF
-Imports Belletra.Basis.Vorgaben
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.WPF
+Imports Quatero.Basis.Vorgaben
 Imports Belletra.Documents
 Imports Belletra.Programmeinstellungen.Schnittstellen
 Imports System.Windows
@@ -43,7 +43,7 @@ Public Class Filial_EinstellungenView
     End Sub
 
     Private Sub btnStored_Click(sender As Object, e As RoutedEventArgs) Handles btnStored.Click
-        Dim access = New BelletraWpfAccessAufruf()
+        Dim access = New EvrovanWpfAccessAufruf()
 
         Dim feedback As Integer
 
@@ -51,7 +51,7 @@ Public Class Filial_EinstellungenView
         ' that choice asks for confirmation before activating. Any other choice deactivates
         ' without asking.
         If CType(DataContext, ModelFilial_Einstellungen).LagerbestandsanzeigeValue = 4 Then
-            feedback = BelletraWpfMsgBox.Show("Filial_Einstellungen", "DBUpdate", "Sollen die notwendigen Datenbankaktualisierungen für das Filialmodul jetzt durchführt werden?", "Frage", "Datenbank aktualisieren", "Datenbank nicht aktualisieren")
+            feedback = EvrovanWpfMsgBox.Show("Filial_Einstellungen", "DBUpdate", "Sollen die notwendigen Datenbankaktualisierungen für das Filialmodul jetzt durchführt werden?", "Frage", "Datenbank aktualisieren", "Datenbank nicht aktualisieren")
             If feedback = MsgBoxResult.Yes Then
                 access.RunFunctionWithArgs("FilialModul_WebInterfaceAktivieren", True)
             End If
@@ -173,12 +173,12 @@ Public Class ModelFilial_Einstellungen
                         ' With a debugger attached, the registration check only shows a notice and
                         ' still lets the value through.
                         If Not Variables.GlobalVar.LiBraSRegistierung.FilialModul And Not System.Diagnostics.Debugger.IsAttached Then
-                            BelletraWpfMsgBox.Show("Artikel_Filial_Einstellungen", "Gutscheine Online", "Sie könnten diesen Vorgabewert nicht setzen, da Sie nicht für das Filialmodul freigeschaltet sind. ", "Gutschein Online", "OK")
+                            EvrovanWpfMsgBox.Show("Artikel_Filial_Einstellungen", "Gutscheine Online", "Sie könnten diesen Vorgabewert nicht setzen, da Sie nicht für das Filialmodul freigeschaltet sind. ", "Gutschein Online", "OK")
                             ' This changes only what is saved below. The property itself was
                             ' already set above.
                             value = False
                         ElseIf Not Variables.GlobalVar.LiBraSRegistierung.FilialModul And System.Diagnostics.Debugger.IsAttached Then
-                            BelletraWpfMsgBox.Show("Artikel_Filial_Einstellungen", "Gutscheine Online", "Filialmodul nicht registriert, Debug Modus ist an.", "Gutschein Online", "OK")
+                            EvrovanWpfMsgBox.Show("Artikel_Filial_Einstellungen", "Gutscheine Online", "Filialmodul nicht registriert, Debug Modus ist an.", "Gutschein Online", "OK")
                         End If
                     End If
                     ' The value is stored inverted: online True saves Gutschein_Offline = False.
@@ -191,17 +191,17 @@ Public Class ModelFilial_Einstellungen
         ' The checks run in this order: registration, then whether online is active, then
         ' confirmation. Any of them cancels before anything is deleted.
         If Not Variables.GlobalVar.LiBraSRegistierung.FilialModul And Not System.Diagnostics.Debugger.IsAttached Then
-            BelletraWpfMsgBox.ShowOK("Kein Filialmodul aktiv. Aktion wird abgebrochen.")
+            EvrovanWpfMsgBox.ShowOK("Kein Filialmodul aktiv. Aktion wird abgebrochen.")
             Return
         End If
 
         If Not GutscheinOnline Then
-            BelletraWpfMsgBox.ShowOK("Gutschein Online System ist nicht aktiv. Aktion wird abgebrochen")
+            EvrovanWpfMsgBox.ShowOK("Gutschein Online System ist nicht aktiv. Aktion wird abgebrochen")
             Return
         End If
 
 
-        If BelletraWpfMsgBox.ShowSimple("Soll das Online Gutschein System wirklich deaktiviert werden?" & vbNewLine & "Alle lokal hinterlegten Gutscheine werden dabei aus der Tabelle gelöscht und durch das Online-System ersetzt!", "Gutschein Online Deaktivieren", "Deaktivieren und löschen", "Abbrechen") = vbNo Then
+        If EvrovanWpfMsgBox.ShowSimple("Soll das Online Gutschein System wirklich deaktiviert werden?" & vbNewLine & "Alle lokal hinterlegten Gutscheine werden dabei aus der Tabelle gelöscht und durch das Online-System ersetzt!", "Gutschein Online Deaktivieren", "Deaktivieren und löschen", "Abbrechen") = vbNo Then
             Return
         End If
 
@@ -230,7 +230,7 @@ Public Class ModelFilial_Einstellungen
             Else
                 SetAndNotify(_AdrSenden, value, Function() AdrSenden)
             End If
-            Dim accessProc = New BelletraWpfAccessAufruf
+            Dim accessProc = New EvrovanWpfAccessAufruf
             ' The key holds the ProgID that sends addresses. On load the box shows as checked only
             ' when that ProgID matches this one.
             If Not Loading Then
@@ -295,7 +295,7 @@ Public Class ModelFilial_Einstellungen
         Get
             If _CmdGutscheinAbgleichen Is Nothing Then
                 _CmdGutscheinAbgleichen = New UiDelegateCommand(Sub(o)
-                                                                    Dim access = New BelletraWpfAccessAufruf()
+                                                                    Dim access = New EvrovanWpfAccessAufruf()
                                                                     access.RunFunctionWithArgs("GutscheineOfflineToOnline_ReOrg")
                                                                     ObjectHandler.Hauptfenster.Activate()
                                                                 End Sub)
@@ -320,7 +320,7 @@ Public Class ModelFilial_Einstellungen
         Get
             If _CmdBestandKomplettAbgleich Is Nothing Then
                 _CmdBestandKomplettAbgleich = New UiDelegateCommand(Sub(o)
-                                                                        Dim access = New BelletraWpfAccessAufruf()
+                                                                        Dim access = New EvrovanWpfAccessAufruf()
                                                                         access.RunFunctionWithArgs("EigeneBeständeInitialisieren")
                                                                         ObjectHandler.Hauptfenster.Activate()
                                                                     End Sub)

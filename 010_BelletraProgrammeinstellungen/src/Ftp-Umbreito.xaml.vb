@@ -1,6 +1,6 @@
 Imports System.Windows.Input
 Imports Belletra.Programmeinstellungen.Schnittstellen
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 Public Class FTP_UmbreitView
 Inherits VorgabeViewControl

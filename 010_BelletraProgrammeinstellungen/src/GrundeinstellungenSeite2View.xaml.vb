@@ -1,9 +1,9 @@
 Imports System.Windows
 Imports System.Windows.Controls
 Imports System.Windows.Media.Animation
-Imports Belletra.Basis
+Imports Quatero.Basis
 Imports Belletra.Basis.KasseEnums
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis.Registry
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 Partial Public Class GrundeinstellungenSeite2View

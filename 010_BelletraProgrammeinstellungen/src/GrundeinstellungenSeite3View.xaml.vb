@@ -12,7 +12,7 @@ Public Class GrundeinstellungenSeite3View
     Private Sub checkBelegTerminalübergreifenParken_Click(sender As Object, e As RoutedEventArgs) Handles checkBelegTerminalübergreifenParken.Click
         If DataContext IsNot Nothing Then
             If DataContext.KassenSichV_Aktiv = True And checkBelegTerminalübergreifenParken.IsChecked = True Then
-                Basis.WPF.BelletraWpfMsgBox.Show("Kasse Vorgaben", "Terminalübergreifendes Parken", "Bei aktiver KassenSichV ist das terminalübergreifende Parken nicht möglich", "Aktion nicht möglich", "OK")
+                Quatero.Basis.WPF.EvrovanWpfMsgBox.Show("Kasse Vorgaben", "Terminalübergreifendes Parken", "Bei aktiver KassenSichV ist das terminalübergreifende Parken nicht möglich", "Aktion nicht möglich", "OK")
                 checkBelegTerminalübergreifenParken.IsChecked = False
             End If
         End If

@@ -1,9 +1,9 @@
 Imports System.Windows
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 Imports Belletra.Kasse.Daten
 
 Public Class GrundeinstellungenSeite3ViewModel
-    Inherits Belletra.Basis.WPF.ViewModelNotifyPropertyChanged
+    Inherits Quatero.Basis.WPF.ViewModelNotifyPropertyChanged
 
     Public Sub New()
         ' The objBemerkungen getter creates the object on first access, so this call never finds
@@ -40,8 +40,8 @@ Public Class GrundeinstellungenSeite3ViewModel
                 ' The templates are backed up and replaced once per installation. After
                 ' KassenSichV_SicherungGelaufen is set, later activations skip both the dialog and
                 ' the file copies.
-                If Basis.Vorgaben.VorgabeBool.GetVorgabewert("KassenSichV_SicherungGelaufen", False) = False Then
-                    If Basis.WPF.BelletraWpfMsgBox.Show("Kasse Vorgabewerte", "KassenSichV", "Achtung: Wenn Sie die KassenSichV aktivieren, wird die bisherige Belegvorlage ersetzt " _
+                If Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("KassenSichV_SicherungGelaufen", False) = False Then
+                    If Quatero.Basis.WPF.EvrovanWpfMsgBox.Show("Kasse Vorgabewerte", "KassenSichV", "Achtung: Wenn Sie die KassenSichV aktivieren, wird die bisherige Belegvorlage ersetzt " _
                                                    & "und eventuell individuelle Änderungen an dieser gehen verloren. KassenSichV aktivieren?", "KassenSichV aktivieren?",
                                                    "KassenSichV aktivieren", "Nicht aktivieren, Beleg-Vorlage erhalten") = MessageBoxResult.Yes Then
 
@@ -50,10 +50,10 @@ Public Class GrundeinstellungenSeite3ViewModel
                         ' stored as False at once and the setter returns before any template is
                         ' touched.
                         If Basis.Variables.GlobalVar.LiBraSRegistierung.KassenSichV_AnzahlKassen = 0 Then
-                            Basis.WPF.BelletraWpfMsgBox.Show("Vorgabewerte", "KassenSichV", "Sie können die TSE nicht aktivieren, da die Registrierung keine Lizenzen" &
+                            Quatero.Basis.WPF.EvrovanWpfMsgBox.Show("Vorgabewerte", "KassenSichV", "Sie können die TSE nicht aktivieren, da die Registrierung keine Lizenzen" &
                                                             " zur Verfügung gestellt hat. Aktivierung wird abgebrochen. Bitte wenden Sie sich im Zweifelsfall an Beispielsoft.", "KassenSichV aktivieren", "OK")
                             _KassenSichV_Aktiv = False
-                            Basis.Vorgaben.VorgabeBool.SaveVorgabewert("KassenSichV_Aktiv", _KassenSichV_Aktiv)
+                            Quatero.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("KassenSichV_Aktiv", _KassenSichV_Aktiv)
                             Return
                         End If
 
@@ -99,10 +99,10 @@ Public Class GrundeinstellungenSeite3ViewModel
                         End If
 
                         ' Nun ist eine Sicherung gelaufen, diese darf nur einmal passieren!
-                        Basis.Vorgaben.VorgabeBool.SaveVorgabewert("KassenSichV_SicherungGelaufen", True)
+                        Quatero.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("KassenSichV_SicherungGelaufen", True)
 
                         'Ausparken über Kassen hindweg muss aus sein
-                        Basis.Vorgaben.VorgabeBool.SaveVorgabewert("Kasse_AusparkenÜberKassenHinweg", False)
+                        Quatero.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("Kasse_AusparkenÜberKassenHinweg", False)
                     Else
                         ' Bei Abbruch ist die KassenSichV IMMER aus!
                         Me._KassenSichV_Aktiv = False
@@ -116,9 +116,9 @@ Public Class GrundeinstellungenSeite3ViewModel
                 Else
                     ' The TSE is disabled only when both confirmations return No. Any other answer
                     ' keeps the TSE and its ID.
-                    If Basis.WPF.BelletraWpfMsgBox.Show("Kasse Vorgabewerte", "KassenSichV", "Achtung: Wenn Sie die KassenSichV deaktivieren wird die bereits aktive TSE unwiderruflich deaktiviert! Wirklich durchführen?", "TSE deaktivieren?",
+                    If Quatero.Basis.WPF.EvrovanWpfMsgBox.Show("Kasse Vorgabewerte", "KassenSichV", "Achtung: Wenn Sie die KassenSichV deaktivieren wird die bereits aktive TSE unwiderruflich deaktiviert! Wirklich durchführen?", "TSE deaktivieren?",
                                                        "TSE und Transaktionen behalten (empfohlen)", "TSE deaktivieren") = MessageBoxResult.No Then
-                        If Basis.WPF.BelletraWpfMsgBox.Show("Kasse Vorgabewerte", "KassenSichV", "Achtung: Sind sie sicher dass sie die TSE deaktivieren wollen? Zusammenführen einer neuen TSE mit der alten ist NICHT möglich!", "TSE deaktivieren?",
+                        If Quatero.Basis.WPF.EvrovanWpfMsgBox.Show("Kasse Vorgabewerte", "KassenSichV", "Achtung: Sind sie sicher dass sie die TSE deaktivieren wollen? Zusammenführen einer neuen TSE mit der alten ist NICHT möglich!", "TSE deaktivieren?",
                                                        "TSE und Transaktionen behalten (empfohlen)", "TSE deaktivieren") = MessageBoxResult.No Then
 
                             ' The ID is captured before it is cleared, so the log entry can still
@@ -130,7 +130,7 @@ Public Class GrundeinstellungenSeite3ViewModel
                                 Basis.Logging.Anlegen("KassenSichV - KassenSichV und TSE durch Kunde deaktiviert. TSE ID " & s, Basis.Logging.LibrasModul.Kasse, Basis.Logging.Wichtigkeit.Wichtig, Basis.Logging.LogEintragDebugLevel.Keiner)
                                 ' There is no WHERE clause, so the client GUID is cleared for
                                 ' every register row, not only this one.
-                                Basis.Datenbank.SQLConnect.RunSql("UPDATE Kassen set ClientGUID = ''", True, True, 30)
+                                Quatero.Basis.Datenbank.SQLConnect.RunSql("UPDATE Kassen set ClientGUID = ''", True, True, 30)
                                 KassenSichV_TssID = ""
                                 Basis.Variables.GlobalVar.Fiskaly_TssID = ""
                             End If

@@ -3,8 +3,8 @@ Imports System.Windows
 Imports System.Windows.Controls
 Imports System.Windows.Input
 Imports System.Windows.Markup
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 Partial Public Class ImportEinstellungenView
@@ -68,7 +68,7 @@ Partial Public Class ImportEinstellungenView
         ' The setting is a single integer built from the TypImportAuflagenPrüfung bits. For
         ' example, 2 + 4 + 16 = 22 means first ISBN primary, automatic linking, and only unused
         ' ISBNs.
-        Dim c As Integer = Basis.Vorgaben.VorgabeInt.GetVorgabewert("ArtikelImport_AuflagePrüfen", CInt("0"))
+        Dim c As Integer = Quatero.Basis.Vorgaben.VorgabeInt.GetVorgabewert("ArtikelImport_AuflagePrüfen", CInt("0"))
         Dim dc As ImportEinstellungenViewModel = CType(Me.DataContext, ImportEinstellungenViewModel)
         dc.ArtikelImport_AuflagePrüfen = c <> 0
         dc.ArtikelImport_ErstePrimär = (c And 2) = 2
@@ -99,7 +99,7 @@ Partial Public Class ImportEinstellungenView
             End If
 
         End If
-        Basis.Vorgaben.VorgabeInt.SaveVorgabewert("ArtikelImport_AuflagePrüfen", c)
+        Quatero.Basis.Vorgaben.VorgabeInt.SaveVorgabewert("ArtikelImport_AuflagePrüfen", c)
     End Sub
 End Class
 
@@ -121,7 +121,7 @@ Public Class ReservierungBemerkungViewModel
         ' the table a second time.
         Dim k1 As New ReservierungBemerkungUIModelCollection
         For Each dr As Basis.tblArtikelReservierungBemerkung.Artikel_ReservierungBemerkungRow In dtReservierungBemerkungTable.Rows
-            Dim kl As New ReservierungBemerkungUIModel With {.BelletraUIModelList = k1, .Text = dr.Text}
+            Dim kl As New ReservierungBemerkungUIModel With {.EvrovanUIModelList = k1, .Text = dr.Text}
             k1.Add(kl)
         Next
 
@@ -144,7 +144,7 @@ Public Class ReservierungBemerkungViewModel
                                            dr.Delete()
                                        End If
                                    End Sub
-        AddHandler k1.ItemChanged, Sub(itemChanged As ReservierungBemerkungUIModel, keys As BelletraUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
+        AddHandler k1.ItemChanged, Sub(itemChanged As ReservierungBemerkungUIModel, keys As EvrovanUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
                                        Try
                                            ' If no row matches the key value, dr is Nothing and
                                            ' the exception is swallowed, so the change does not
@@ -178,7 +178,7 @@ Public Class ReservierungBemerkungViewModel
     Private _CmdRemoveAll As UiDelegateCommand
     Public ReadOnly Property CmdRemoveAll As ICommand
         Get
-            If _CmdRemoveAll Is Nothing Then _CmdRemoveAll = New UiDelegateCommand(Sub(a) CmdRemoveAll_Execute(CType(a, BelletraDataGrid)))
+            If _CmdRemoveAll Is Nothing Then _CmdRemoveAll = New UiDelegateCommand(Sub(a) CmdRemoveAll_Execute(CType(a, EvrovanDataGrid)))
             Return _CmdRemoveAll
         End Get
     End Property
@@ -187,7 +187,7 @@ Public Class ReservierungBemerkungViewModel
     Private _CmdRemove As UiDelegateCommand
     Public ReadOnly Property CmdRemove As ICommand
         Get
-            If _CmdRemove Is Nothing Then _CmdRemove = New UiDelegateCommand(Sub(a) CmdRemove_Execute(CType(a, BelletraDataGrid)))
+            If _CmdRemove Is Nothing Then _CmdRemove = New UiDelegateCommand(Sub(a) CmdRemove_Execute(CType(a, EvrovanDataGrid)))
             Return _CmdRemove
         End Get
     End Property
@@ -236,14 +236,14 @@ Public Class ReservierungBemerkungViewModel
         ListSelectedItem = tmpItem
     End Sub
 
-    Private Sub CmdRemoveAll_Execute(ByVal currentDataGrid As Basis.WPF.BelletraDataGrid)
-        If Basis.Forms.BelletraMsgBox.Show("Sollen alle Bemerkungen in der Liste gelöscht werden?", Basis.Forms.BelletraMsgBoxStyle.All, "Löschen", "Nicht löschen", "ProgEinstellungen", "AlleBemerkungLöschen", "Bemerkung löschen Frage") = Basis.Forms.BelletraMsgBoxResult.Yes Then
+    Private Sub CmdRemoveAll_Execute(ByVal currentDataGrid As Quatero.Basis.WPF.EvrovanDataGrid)
+        If Quatero.Basis.Forms.EvrovanMsgBox.Show("Sollen alle Bemerkungen in der Liste gelöscht werden?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.All, "Löschen", "Nicht löschen", "ProgEinstellungen", "AlleBemerkungLöschen", "Bemerkung löschen Frage") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
             ' This resets the list to three default remarks directly in the database, bypassing
             ' the data table. Any unsaved changes in the table are then discarded by Datenlesen.
-            Basis.Datenbank.SQLConnect.RunSql("DELETE From Artikel_ReservierungBemerkung", True, True, 30)
-            Basis.Datenbank.SQLConnect.RunSql("Insert Into Artikel_ReservierungBemerkung(Text) Values ('Abholer')", True, True, 30)
-            Basis.Datenbank.SQLConnect.RunSql("Insert Into Artikel_ReservierungBemerkung(Text) Values ('Abholer anrufen')", True, True, 30)
-            Basis.Datenbank.SQLConnect.RunSql("Insert Into Artikel_ReservierungBemerkung(Text) Values ('Abholer / Geschenk')", True, True, 30)
+            Quatero.Basis.Datenbank.SQLConnect.RunSql("DELETE From Artikel_ReservierungBemerkung", True, True, 30)
+            Quatero.Basis.Datenbank.SQLConnect.RunSql("Insert Into Artikel_ReservierungBemerkung(Text) Values ('Abholer')", True, True, 30)
+            Quatero.Basis.Datenbank.SQLConnect.RunSql("Insert Into Artikel_ReservierungBemerkung(Text) Values ('Abholer anrufen')", True, True, 30)
+            Quatero.Basis.Datenbank.SQLConnect.RunSql("Insert Into Artikel_ReservierungBemerkung(Text) Values ('Abholer / Geschenk')", True, True, 30)
             ' This builds a new table and a new collection with fresh handlers, replacing the
             ' bound list.
             Datenlesen()
@@ -251,7 +251,7 @@ Public Class ReservierungBemerkungViewModel
 
     End Sub
 
-    Private Sub CmdRemove_Execute(ByVal currentDataGrid As Basis.WPF.BelletraDataGrid)
+    Private Sub CmdRemove_Execute(ByVal currentDataGrid As Quatero.Basis.WPF.EvrovanDataGrid)
 
         If ListSelectedItem Is Nothing Then
             MsgBox("Sie müssen einen Datensatz auswählen!", MsgBoxStyle.Information, "Belletra Programmeinstellungen - Hinweis")
@@ -259,7 +259,7 @@ Public Class ReservierungBemerkungViewModel
         End If
 
         'Frage, ob die ausgewählte Bemerkung tatsächlich gelöscht werden soll
-        If Basis.Forms.BelletraMsgBox.Show("Soll die Bemerkung '" & Trim(Basis.Datentypen.UtilString.NZ(ListSelectedItem.Text)) & "' gelöscht werden?", Basis.Forms.BelletraMsgBoxStyle.All, "Löschen", "Nicht löschen", "ProgEinstellungen", "BemerkungLöschen", "Bemerkung löschen Frage") = Basis.Forms.BelletraMsgBoxResult.Yes Then
+        If Quatero.Basis.Forms.EvrovanMsgBox.Show("Soll die Bemerkung '" & Trim(Quatero.Basis.Datentypen.UtilString.NZ(ListSelectedItem.Text)) & "' gelöscht werden?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.All, "Löschen", "Nicht löschen", "ProgEinstellungen", "BemerkungLöschen", "Bemerkung löschen Frage") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
 
             ' Removing the item raises ItemDeleted, which only marks the row as deleted until the
             ' next save.
@@ -277,12 +277,12 @@ Public Class ReservierungBemerkungViewModel
 End Class
 
 Public Class ReservierungBemerkungUIModel
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
     ''' <summary>
     ''' Text is the key and must be unique, not null and not empty.
     ''' </summary>
-    <BelletraUIModel(DataField:="Text", PrimaryKey:=True, UniqueField:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
+    <EvrovanUIModel(DataField:="Text", PrimaryKey:=True, UniqueField:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
     Public Property Text As String
         Get
             Return _Text
@@ -302,7 +302,7 @@ Public Class ReservierungBemerkungUIModel
 End Class
 
 Public Class ReservierungBemerkungUIModelCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of ReservierungBemerkungUIModel)
+    Inherits EvrovanUIModelBaseObservableCollection(Of ReservierungBemerkungUIModel)
 
 End Class
 
@@ -318,7 +318,7 @@ Partial Public Class NachrichtEmailView
             ' These names refer to the text box controls declared in the XAML, not to their text.
             ' The flag is therefore written whenever those controls exist.
             If Me.eMail_FM IsNot Nothing Or Me.eMail_BE IsNot Nothing Or Me.eMail_WE IsNot Nothing Then
-                Basis.Vorgaben.VorgabeStr.SaveVorgabewert("AbholscheinPerEmail", "1")
+                Quatero.Basis.Vorgaben.VorgabeStr.SaveVorgabewert("AbholscheinPerEmail", "1")
             End If
         End If
     End Sub
@@ -359,13 +359,13 @@ Public Class NachrichtEmailViewModel
 
                 Case "eMail_WE"
                     ' The chosen path is stored only after passing through MakeDateinameAllgemein.
-                    eMail_WE = Basis.App.ProgPfad.MakeDateinameAllgemein(tmpDateiname)
+                    eMail_WE = Quatero.Basis.App.ProgPfad.MakeDateinameAllgemein(tmpDateiname)
 
                 Case "eMail_BE"
-                    eMail_BE = Basis.App.ProgPfad.MakeDateinameAllgemein(tmpDateiname)
+                    eMail_BE = Quatero.Basis.App.ProgPfad.MakeDateinameAllgemein(tmpDateiname)
 
                 Case "eMail_FM"
-                    eMail_FM = Basis.App.ProgPfad.MakeDateinameAllgemein(tmpDateiname)
+                    eMail_FM = Quatero.Basis.App.ProgPfad.MakeDateinameAllgemein(tmpDateiname)
             End Select
         End If
 

@@ -1,10 +1,10 @@
 Imports System.Windows
 Imports System.Windows.Controls
 Imports System.Windows.Input
-Imports Belletra.Basis
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis
+Imports Quatero.Basis.Forms
 Imports Belletra.Basis.Variables.GlobalVar
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 ''' <summary>
 ''' View model for the per-supplier import defaults. Edits to VorgabewerteImportList are mirrored
@@ -75,7 +75,7 @@ Public Class ImportEinstellungenViewModel
 
             Dim TempItem As New VorgabewerteImportUIModel With
             {
-                .BelletraUIModelList = ImportTemp,
+                .EvrovanUIModelList = ImportTemp,
                 .Key = dt.Key,
                 .Lieferant = dt.Lieferant,
                 .ImportDatei = dt.ImportDatei,
@@ -152,7 +152,7 @@ Public Class ImportEinstellungenViewModel
                 _CmdAdd = New UiDelegateCommand(Sub()
                                                     Dim objNewItem As New VorgabewerteImportUIModel With
                                                     {
-                                                        .BelletraUIModelList = VorgabewerteImportList,
+                                                        .EvrovanUIModelList = VorgabewerteImportList,
                                                         .Lieferant = 0,
                                                         .ImportDatei = 0,
                                                         .AufrufFunktionNr = 0
@@ -173,18 +173,18 @@ Public Class ImportEinstellungenViewModel
     Public ReadOnly Property CmdRemove As ICommand
         Get
             If _CmdRemove Is Nothing Then
-                _CmdRemove = New UiDelegateCommand(Sub(currentDataGrid As BelletraDataGrid)
+                _CmdRemove = New UiDelegateCommand(Sub(currentDataGrid As EvrovanDataGrid)
                                                        If ListSelectedItem Is Nothing Then
                                                            MsgBox("Sie müssen einen Datensatz auswählen!", vbInformation, "Belletra Programmeinstellungen - Hinweis")
                                                            Exit Sub
                                                        End If
 
-                                                       Dim Ergebnis As BelletraMsgBoxResult
-                                                       Ergebnis = BelletraMsgBox.Show("Soll der Datensatz wirklich gelöscht werden?" _
-                                                       , BelletraMsgBoxStyle.YesNo Or BelletraMsgBoxStyle.Exclamation _
-                                                       Or BelletraMsgBoxStyle.DefaultButton2, "Löschen", "Nicht löschen", "ProgEinstellungen", "ImportSettingsView", "Datensatz löschen Frage")
+                                                       Dim Ergebnis As EvrovanMsgBoxResult
+                                                       Ergebnis = EvrovanMsgBox.Show("Soll der Datensatz wirklich gelöscht werden?" _
+                                                       , EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.PictureExclamation _
+                                                       Or EvrovanMsgBoxStyle.DefaultButtonNo, "Löschen", "Nicht löschen", "ProgEinstellungen", "ImportSettingsView", "Datensatz löschen Frage")
 
-                                                       If Ergebnis = BelletraMsgBoxResult.Yes Then
+                                                       If Ergebnis = EvrovanMsgBoxResult.EvrovanYes Then
                                                            ' Removing the item raises ItemDeleted, which marks
                                                            ' the DataTable row for deletion. The grid is
                                                            ' refreshed afterwards so it no longer shows the
@@ -548,27 +548,27 @@ End Class
 #Region "CollectionClasses"
 
 Public Class WarengruppenCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of WarengruppenObjekt)
+    Inherits EvrovanUIModelBaseObservableCollection(Of WarengruppenObjekt)
 
 End Class
 
 Public Class LieferantAuswahlImportCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of LieferantenAuswahlObjekt)
+    Inherits EvrovanUIModelBaseObservableCollection(Of LieferantenAuswahlObjekt)
 
 End Class
 
 Public Class VorgabewerteImportCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of VorgabewerteImportUIModel)
+    Inherits EvrovanUIModelBaseObservableCollection(Of VorgabewerteImportUIModel)
 
 End Class
 
 Public Class AufrufFunktionNrCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of AufrufFunktionNrObjekt)
+    Inherits EvrovanUIModelBaseObservableCollection(Of AufrufFunktionNrObjekt)
 
 End Class
 
 Public Class MwstCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of MwstObjekt)
+    Inherits EvrovanUIModelBaseObservableCollection(Of MwstObjekt)
 
 End Class
 
@@ -577,14 +577,14 @@ End Class
 #Region "UIModelClasses"
 
 Public Class WarengruppenObjekt
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
     Public Property Warengruppe As String
     Public Property Bezeichnung As String
 End Class
 
 Public Class MwstObjekt
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
     Public Property ID As Integer
     Public Property Bezeichnung As String
@@ -596,9 +596,9 @@ End Class
 ''' argument.
 ''' </summary>
 Public Class VorgabewerteImportUIModel
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
-    <BelletraUIModel(DataField:="Key", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
+    <EvrovanUIModel(DataField:="Key", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
     Public Property Key As Integer
         Get
             Return _Key
@@ -612,7 +612,7 @@ Public Class VorgabewerteImportUIModel
 
     Private _Key As Integer
 
-    <BelletraUIModel(DataField:="Lieferant")>
+    <EvrovanUIModel(DataField:="Lieferant")>
     Public Property Lieferant As Integer
         Get
             Return _Lieferant
@@ -626,7 +626,7 @@ Public Class VorgabewerteImportUIModel
 
     Private _Lieferant As Integer
 
-    <BelletraUIModel(DataField:="ImportDatei", MaxStringLength:=100)>
+    <EvrovanUIModel(DataField:="ImportDatei", MaxStringLength:=100)>
     Public Property ImportDatei As String
         Get
             Return _ImportDatei
@@ -640,7 +640,7 @@ Public Class VorgabewerteImportUIModel
 
     Private _ImportDatei As String
 
-    <BelletraUIModel(DataField:="AufrufFunktionNr")>
+    <EvrovanUIModel(DataField:="AufrufFunktionNr")>
     Public Property AufrufFunktionNr As Integer
         Get
             Return _AufrufFunktionNr
@@ -654,7 +654,7 @@ Public Class VorgabewerteImportUIModel
 
     Private _AufrufFunktionNr As Integer
 
-    <BelletraUIModel(DataField:="VKImportProzZuschlag")>
+    <EvrovanUIModel(DataField:="VKImportProzZuschlag")>
     Public Property VKImportProzZuschlag As Double
         Get
             Return _VKImportProzZuschlag
@@ -676,7 +676,7 @@ Public Class VorgabewerteImportUIModel
 
     Private _VKImportProzZuschlag As Double
 
-    <BelletraUIModel(DataField:="ZuschlagAufMWSTArt")>
+    <EvrovanUIModel(DataField:="ZuschlagAufMWSTArt")>
     Public Property ZuschlagAufMWSTArt As Byte
         Get
             Return _ZuschlagAufMWSTArt

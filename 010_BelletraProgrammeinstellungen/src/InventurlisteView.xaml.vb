@@ -1,4 +1,4 @@
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 ''' <summary>
 ''' Interaktionslogik für InventurlisteView.xaml

@@ -1,8 +1,8 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Registry
 Imports Belletra.Basis.Variables
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports Belletra.POS.FiskalyConnector
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
@@ -108,11 +108,11 @@ Public Class KassenSichVViewModel
                     ' With no licensed registers, activation is refused and False is written to
                     ' the stored default, not just to the field.
                     If GlobalVar.LiBraSRegistierung.KassenSichV_AnzahlKassen = 0 Then
-                        BelletraWpfMsgBox.Show("Vorgabewerte", "KassenSichV", "Sie können die TSE nicht aktivieren, da die Registrierung keine Lizenzen zur Verfügung gestellt hat." & vbNewLine &
+                        EvrovanWpfMsgBox.Show("Vorgabewerte", "KassenSichV", "Sie können die TSE nicht aktivieren, da die Registrierung keine Lizenzen zur Verfügung gestellt hat." & vbNewLine &
                         "Aktivierung wird abgebrochen." & vbNewLine & vbNewLine & "Bitte wenden Sie sich im Zweifelsfall an Musterfirma.", "KassenSichV aktivieren", "OK")
                         _KassenSichV_Aktiv = False
                         value = False
-                        Belletra.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("KassenSichV_Aktiv", _KassenSichV_Aktiv)
+                        Quatero.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("KassenSichV_Aktiv", _KassenSichV_Aktiv)
                     Else
                         _KassenSichV_Aktiv = value
                     End If
@@ -124,10 +124,10 @@ Public Class KassenSichVViewModel
                     Else
                         ' Both dialogs must return the deactivate button. Any other answer keeps
                         ' the previous value.
-                        If BelletraWpfMsgBox.Show("Kasse Vorgabewerte", "KassenSichV", "Achtung: Wenn Sie die KassenSichV deaktivieren wird die bereits aktive TSE unwiderruflich deaktiviert! Wirklich durchführen?",
-                                                 "TSE deaktivieren?", "TSE und Transaktionen behalten (empfohlen)", "TSE deaktivieren") = BelletraMsgBoxResult.ButtonClickedDeaktivieren Then
-                            If BelletraWpfMsgBox.Show("Kasse Vorgabewerte", "KassenSichV", "Achtung: Sind sie sicher dass sie die TSE deaktivieren wollen? Zusammenführen einer neuen TSE mit der alten ist NICHT möglich!",
-                                                     "TSE deaktivieren?", "TSE und Transaktionen behalten (empfohlen)", "TSE deaktivieren") = BelletraMsgBoxResult.ButtonClickedDeaktivieren Then
+                        If EvrovanWpfMsgBox.Show("Kasse Vorgabewerte", "KassenSichV", "Achtung: Wenn Sie die KassenSichV deaktivieren wird die bereits aktive TSE unwiderruflich deaktiviert! Wirklich durchführen?",
+                                                 "TSE deaktivieren?", "TSE und Transaktionen behalten (empfohlen)", "TSE deaktivieren") = EvrovanMsgBoxResult.ButtonClickedDeaktivieren Then
+                            If EvrovanWpfMsgBox.Show("Kasse Vorgabewerte", "KassenSichV", "Achtung: Sind sie sicher dass sie die TSE deaktivieren wollen? Zusammenführen einer neuen TSE mit der alten ist NICHT möglich!",
+                                                     "TSE deaktivieren?", "TSE und Transaktionen behalten (empfohlen)", "TSE deaktivieren") = EvrovanMsgBoxResult.ButtonClickedDeaktivieren Then
                                 ' The ID is captured before it is cleared so the log entry still
                                 ' names the disabled TSE.
                                 Dim sTseID = KassenSichV_TssID

@@ -1,17 +1,17 @@
 Imports System.Windows.Controls
-Imports Belletra.Basis.WPF
-Imports Belletra.Basis.Vorgaben
+Imports Quatero.Basis.WPF
+Imports Quatero.Basis.Vorgaben
 
 Public Class KompatibilitätView
 	Private Sub btnProgrammeinstellungen_Click(sender As Object, e As Windows.RoutedEventArgs) Handles btnProgrammeinstellungen.Click
-		BelletraUIWaitService.SetBusyState()
+		EvrovanUIWaitService.SetBusyState()
 		'Programmeinstellungen
-		Dim k As New BelletraWpfAccessAufruf
+		Dim k As New EvrovanWpfAccessAufruf
 		k.RunFunctionWithArgs("OpenAlteVorgabewerte")
 	End Sub
 
 	Private Sub btnNeueProgrammeinstellungen_Click(sender As Object, e As Windows.RoutedEventArgs) Handles btnNeueProgrammeinstellungen.Click
-		BelletraUIWaitService.SetBusyState()
+		EvrovanUIWaitService.SetBusyState()
 		' A new form is created on every click; Show is modeless, so this handler returns at once.
 		Dim NeuVorgabeform As New VorgabeMainForm
 		' Not TopMost, so the form can fall behind other windows.

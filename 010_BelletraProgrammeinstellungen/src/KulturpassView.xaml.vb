@@ -1,12 +1,12 @@
 Imports System.ComponentModel
 Imports System.Windows
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports BelleTra.Artikel
 Imports BelleTra.Artikel.Allgemein
 Imports BelleTra.Adressen
 Imports BelleTra.Adressen.Allgemein
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datenbank
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 ''' <summary>
@@ -90,7 +90,7 @@ Public Class KulturPassView
 
         ' Checked fires only on checking, and records are created only after the user
         ' confirms.
-        If chkKulturPass.IsChecked = True AndAlso BelletraWpfMsgBox.ShowSimple("Die benötigten Artikel und Kundeinformationen werden jetzt angelegt", "Kunde und Artikel anlegen", "JA - anlegen", "NEIN - abbrechen") = MessageBoxResult.Yes Then
+        If chkKulturPass.IsChecked = True AndAlso EvrovanWpfMsgBox.ShowSimple("Die benötigten Artikel und Kundeinformationen werden jetzt angelegt", "Kunde und Artikel anlegen", "JA - anlegen", "NEIN - abbrechen") = MessageBoxResult.Yes Then
             ' Values already entered are kept; creation runs only when the box is empty.
             If UtilInt.NumLeer(tbxKulturpass_ArtikelIdent) Then
                 ArtikelAnlegen()

@@ -1,5 +1,5 @@
-Imports Belletra.Basis.WPF
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.WPF
+Imports Quatero.Basis.Datenbank
 
 ''' <summary>
 ''' The XAML uses this only as its design-time DataContext.

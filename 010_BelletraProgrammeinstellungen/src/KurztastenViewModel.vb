@@ -1,6 +1,6 @@
 Imports System.Windows.Input
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
 Imports BelleTra.Adressen.Allgemein
 Imports Belletra.Kasse.Daten
 Imports BelleTra.Adressen
@@ -11,7 +11,7 @@ Imports BelleTra.Adressen
 ''' soon as it is changed.
 ''' </summary>
 Public Class KurztastenViewModel
-    Inherits Belletra.Basis.WPF.ViewModelNotifyPropertyChanged
+    Inherits Quatero.Basis.WPF.ViewModelNotifyPropertyChanged
 
     Private m_objTasten As cls_Daten_Kasse_StartTasten_Vorgaben
 
@@ -30,11 +30,11 @@ Public Class KurztastenViewModel
         End Set
     End Property
 
-    Private _CmdCellChanged As Belletra.Basis.WPF.UiDelegateCommand
+    Private _CmdCellChanged As Quatero.Basis.WPF.UiDelegateCommand
     Public ReadOnly Property CmdCellChanged As ICommand
         Get
             If _CmdCellChanged Is Nothing Then
-                _CmdCellChanged = New Belletra.Basis.WPF.UiDelegateCommand(Sub()
+                _CmdCellChanged = New Quatero.Basis.WPF.UiDelegateCommand(Sub()
 
                                                                            End Sub)
             End If
@@ -42,21 +42,21 @@ Public Class KurztastenViewModel
         End Get
     End Property
 
-    Dim cmdAdresseSuchen As Belletra.Basis.WPF.UiDelegateCommand
+    Dim cmdAdresseSuchen As Quatero.Basis.WPF.UiDelegateCommand
     Public ReadOnly Property doAdresseSuchen As ICommand
         Get
             If cmdAdresseSuchen Is Nothing Then
-                cmdAdresseSuchen = New Belletra.Basis.WPF.UiDelegateCommand(AddressOf AdresseSuchen)
+                cmdAdresseSuchen = New Quatero.Basis.WPF.UiDelegateCommand(AddressOf AdresseSuchen)
             End If
             Return cmdAdresseSuchen
         End Get
     End Property
 
-    Dim cmdTasteEntfernen As Belletra.Basis.WPF.UiDelegateCommand
+    Dim cmdTasteEntfernen As Quatero.Basis.WPF.UiDelegateCommand
     Public ReadOnly Property doBtnTasteEntfernen As ICommand
         Get
             If cmdTasteEntfernen Is Nothing Then
-                cmdTasteEntfernen = New Belletra.Basis.WPF.UiDelegateCommand(AddressOf StartTasteLöschen)
+                cmdTasteEntfernen = New Quatero.Basis.WPF.UiDelegateCommand(AddressOf StartTasteLöschen)
             End If
             Return cmdTasteEntfernen
         End Get

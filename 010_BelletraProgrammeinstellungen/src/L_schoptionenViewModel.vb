@@ -1,8 +1,8 @@
 Imports System.Windows
 Imports System.Windows.Input
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.WPF
 
 Public Class LöschoptionenViewModel
     Inherits ViewModelNotifyPropertyChanged
@@ -180,7 +180,7 @@ Public Class LöschoptionenViewModel
                                                                If Files.Count >= 1 Then
                                                                    ' The count shown is the number of files that will
                                                                    ' be deleted, e.g. 37 files gives "( 37 Stück )".
-                                                                   Dim Res As MessageBoxResult = BelletraWpfMsgBox.Show("Löschoptionen", "Bilder löschen",
+                                                                   Dim Res As MessageBoxResult = EvrovanWpfMsgBox.Show("Löschoptionen", "Bilder löschen",
                                                                                                                        "Sind Sie sicher, dass alle Coverbilder ( " & Files.Count & " Stück ) gelöscht werden sollen?",
                                                                                                                        "Hinweis", "Coverbilder löschen", "Coverbilder nicht löschen")
 
@@ -192,7 +192,7 @@ Public Class LöschoptionenViewModel
                                                                        Next
                                                                    End If
                                                                Else
-                                                                   BelletraWpfMsgBox.Show("Löschoptionen", "Bilder löschen", "Keine Bilder zum Löschen gefunden.", "Hinweis", "OK")
+                                                                   EvrovanWpfMsgBox.Show("Löschoptionen", "Bilder löschen", "Keine Bilder zum Löschen gefunden.", "Hinweis", "OK")
                                                                End If
                                                            End If
                                                        End Sub

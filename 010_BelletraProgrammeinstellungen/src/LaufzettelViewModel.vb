@@ -1,6 +1,6 @@
-Imports BelleTra.Basis.WPF
-Imports Belletra.Basis
-Imports Belletra.Basis.WPF.BelletraUIModelBase
+Imports Quatero.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.WPF.EvrovanUIModelBase
 Imports System.Windows.Input
 Imports System.Windows.Controls
 
@@ -27,7 +27,7 @@ Public Class WareneingangWizzardViewModel
              ' until it is set, and TexteCancelSelectedChanged is raised for the view.
              If ListSelectedItem IsNot Nothing Then
                  If ListSelectedItem.AktionsTyp = 0 Then
-                     belleTra.Basis.Forms.BelletraMsgBox.Show("Feld muss ausgefüllt sein", belleTra.Basis.Forms.BelletraMsgBoxStyle.Information, "Achtung")
+                     Quatero.Basis.Forms.EvrovanMsgBox.Show("Feld muss ausgefüllt sein", Quatero.Basis.Forms.EvrovanMsgBoxStyle.PictureInformation, "Achtung")
                      TexteCancelSelectedChanged = True
                      Exit Sub
                  End If
@@ -37,7 +37,7 @@ Public Class WareneingangWizzardViewModel
              ' The new step goes after the highest existing Reihenfolge, e.g. steps 1, 2 and 5
              ' give 6.
              Dim newItem = New WareneingangWizzardUIModel With {
-             .BelletraUIModelList = WareneingangWizzardList,
+             .EvrovanUIModelList = WareneingangWizzardList,
              .AktionsTyp = 0,
              .Reihenfolge = WareneingangWizzardList.GetNewSortID
              }
@@ -55,16 +55,16 @@ Public Class WareneingangWizzardViewModel
         Get
             If _CmdRemove Is Nothing Then
                 _CmdRemove = New UiDelegateCommand(
-     Sub(currentDataGrid As BelletraDataGrid)
+     Sub(currentDataGrid As EvrovanDataGrid)
          ' Without a selection nothing is removed; only a hint is shown.
          If (Me.ListSelectedItem Is Nothing) Then
              MsgBox("Sie müssen einen Datensatz auswählen!", MsgBoxStyle.Information, "Belletra Programmeinstellungen - Hinweis")
              Return
          End If
 
-         Select Case belleTra.basis.Forms.BelletraMsgBox.Show("Soll der Datensatz wirklich gelöscht werden?",
-                                               belleTra.basis.Forms.BelletraMsgBoxStyle.Question Or
-                                               belleTra.basis.Forms.BelletraMsgBoxStyle.DefaultButton1Pressed,
+         Select Case Quatero.basis.Forms.EvrovanMsgBox.Show("Soll der Datensatz wirklich gelöscht werden?",
+                                               Quatero.basis.Forms.EvrovanMsgBoxStyle.PictureInformation Or
+                                               Quatero.basis.Forms.EvrovanMsgBoxStyle.DefaultButton1Pressed,
                                                "Löschen",
                                                "Nicht löschen",
                                                "ProgEinstellungen",
@@ -72,7 +72,7 @@ Public Class WareneingangWizzardViewModel
                                                "Datensatz löschen Frage")
              ' Only Yes removes the step; the ItemDeleted handler marks the matching DataTable row
              ' as deleted.
-             Case belleTra.basis.Forms.BelletraMsgBoxResult.Yes
+             Case Quatero.basis.Forms.EvrovanMsgBoxResult.EvrovanYes
                  WareneingangWizzardList.Remove(Me.ListSelectedItem)
 
                  If currentDataGrid IsNot Nothing Then
@@ -116,7 +116,7 @@ Public Class WareneingangWizzardViewModel
                 ' never blocks the change.
                 If ListSelectedItem Is Nothing = False AndAlso Not ListSelectedItem Is value Then
                     If ListSelectedItem.AktionsTyp = 0 Then
-                        belletra.Basis.Forms.BelletraMsgBox.Show("Feld muss ausgefüllt sein", belleTra.Basis.Forms.BelletraMsgBoxStyle.Information)
+                        Quatero.Basis.Forms.EvrovanMsgBox.Show("Feld muss ausgefüllt sein", Quatero.Basis.Forms.EvrovanMsgBoxStyle.PictureInformation)
                         TexteCancelSelectedChanged = True
                     End If
                 End If
@@ -140,7 +140,7 @@ Public Class WareneingangWizzardViewModel
         For Each WizzardRow As tblArtikelWareneingangWizzard.Artikel_WareneingangWizzardRow In dtWizzardTable.Rows
 
             Dim newItem = New WareneingangWizzardUIModel() With {
-                    .BelletraUIModelList = listWizzard,
+                    .EvrovanUIModelList = listWizzard,
                     .Reihenfolge = WizzardRow.SortID,
                     .Beschreibung = WizzardRow.Beschreibung,
                     .AktionsTyp = WizzardRow.AktionsTyp
@@ -205,7 +205,7 @@ Public Class WareneingangWizzardViewModel
                 ' Saving is refused with False while the selected step is unfilled. Without an
                 ' adapter nothing is saved, yet True is returned.
                 If ListSelectedItem.AktionsTyp = 0 Then
-                    belletra.Basis.Forms.BelletraMsgBox.Show("Feld muss ausgefüllt sein", belleTra.Basis.Forms.BelletraMsgBoxStyle.Information, "Achtung")
+                    Quatero.Basis.Forms.EvrovanMsgBox.Show("Feld muss ausgefüllt sein", Quatero.Basis.Forms.EvrovanMsgBoxStyle.PictureInformation, "Achtung")
                     Return False
                 Else
                     objWizzardAdapter.Update(dtWizzardTable)
@@ -225,7 +225,7 @@ Public Class WareneingangWizzardViewModel
 End Class
 
 Public Class WareneingangWizzardUIModelCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of WareneingangWizzardUIModel)
+    Inherits EvrovanUIModelBaseObservableCollection(Of WareneingangWizzardUIModel)
 
     ''' <summary>
     ''' Returns the highest Reihenfolge plus 1, e.g. 3 and 7 give 8. An empty collection gives 1.
@@ -246,7 +246,7 @@ Public Class WareneingangWizzardUIModelCollection
     End Function
 End Class
 Public Class WareneingangWizzardUIModelCollectionTest
-    Inherits BelletraUIModelBaseObservableCollection(Of AktionTypObjekt)
+    Inherits EvrovanUIModelBaseObservableCollection(Of AktionTypObjekt)
 End Class
 
 ''' <summary>
@@ -254,16 +254,16 @@ End Class
 ''' characters.
 ''' </summary>
 Public Class WareneingangWizzardUIModel
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
-    <BelletraUIModel(DataField:="SortID", NullAllowed:=False, EmptyStringAllowed:=False, PrimaryKey:=True)>
+    <EvrovanUIModel(DataField:="SortID", NullAllowed:=False, EmptyStringAllowed:=False, PrimaryKey:=True)>
     Public Property Reihenfolge As Integer
 
-    <BelletraUIModel(DataField:="Beschreibung", MaxStringLength:=100)>
+    <EvrovanUIModel(DataField:="Beschreibung", MaxStringLength:=100)>
     Public Property Beschreibung As String
 
     Private _AktionsTyp As Integer
-    <BelletraUIModel(DataField:="AktionsTyp")>
+    <EvrovanUIModel(DataField:="AktionsTyp")>
     Public Property AktionsTyp As Integer
         Get
             Return _AktionsTyp

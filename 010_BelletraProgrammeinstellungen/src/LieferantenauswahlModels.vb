@@ -1,18 +1,18 @@
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.WPF
 
 ''' <summary>
 ''' This is the item type the selection collection and view model use. FormatAktiv here carries
 ''' no BelletraUIModel attribute.
 ''' </summary>
 Public Class LieferantenauswahlModel
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
     Public Property FormatAktiv As Boolean
 
     ''' <summary>
     ''' As primary key, ZielFormat must be neither Nothing nor empty.
     ''' </summary>
-    <BelletraUIModel(DataField:="ZielFormat", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
+    <EvrovanUIModel(DataField:="ZielFormat", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
     Public Property ZielFormat As String
 
     Private _IsSelected As Boolean
@@ -30,16 +30,16 @@ Public Class LieferantenauswahlModel
 End Class
 
 Public Class LieferantenauswahlUIModelCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of LieferantenauswahlModel)
+    Inherits EvrovanUIModelBaseObservableCollection(Of LieferantenauswahlModel)
 
 End Class
 Public Class LieferantenauswahlUIModel
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
-    <BelletraUIModel(DataField:="ZielFormat", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
+    <EvrovanUIModel(DataField:="ZielFormat", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
     Public Property ZielFormat As String
 
-    <BelletraUIModel(DataField:="FormatAktiv")>
+    <EvrovanUIModel(DataField:="FormatAktiv")>
     Public Property FormatAktiv As Boolean
 
 End Class

@@ -1,8 +1,8 @@
 Imports System.Windows
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 Public Class LieferantenauswahlView
-    Inherits BelletraWindow
+    Inherits EvrovanWindow
 
     Public Sub New()
 

@@ -1,4 +1,4 @@
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 ''' <summary>
 ''' Read-only selection list: rows are loaded once and never written back.
@@ -32,7 +32,7 @@ Public Class LieferantenauswahlViewModel
         'Behandle Änderungen eines Lieferanten
 
 
-        AddHandler mLieferantenList.ItemChanged, Sub(itemChanged As LieferantenauswahlModel, keys As BelletraUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
+        AddHandler mLieferantenList.ItemChanged, Sub(itemChanged As LieferantenauswahlModel, keys As EvrovanUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
 
                                                      Try
 

@@ -6,7 +6,7 @@ Imports Belletra.Programmeinstellungen.Schnittstellen
 Public Class LokaleEinstellungenView
     Inherits VorgabeViewControl
 
-    Private objHauptlager As Basis.Datenbank.SqlConnectResult
+    Private objHauptlager As Quatero.Basis.Datenbank.SqlConnectResult
 
     Public Sub New()
         MyBase.new()

@@ -1,5 +1,5 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.WPF
 
 Public Class LokaleEinstellungenViewModel
     Inherits ViewModelNotifyPropertyChanged
@@ -45,7 +45,7 @@ Public Class LokaleEinstellungenViewModel
         Dim objBestSich As Basis.tblAdressen_BestSicherheitsabfrage.Adressen_BestSicherheitsabfrageDataTable = objAdressen_BestSicherheitsabfrageAdapter.GetData()
 
         If objBestSich.Count < 1 Then
-            Belletra.Basis.Forms.BelletraMsgBox.Show("Das automatische Senden benötigt eine Konfiguration der Sicherheitsabfrage bei Bestellungen. Das aktivieren des automatischen Senden ist nicht möglich.", Belletra.Basis.Forms.BelletraMsgBoxStyle.OkOnly, "Achtung")
+            Quatero.Basis.Forms.EvrovanMsgBox.Show("Das automatische Senden benötigt eine Konfiguration der Sicherheitsabfrage bei Bestellungen. Das aktivieren des automatischen Senden ist nicht möglich.", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly, "Achtung")
             Return False
         End If
 

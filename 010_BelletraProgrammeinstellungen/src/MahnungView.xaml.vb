@@ -2,14 +2,14 @@ Imports System.Windows
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 Public Class MahnungView
-    Dim objMahnung As Basis.Datenbank.SqlConnectResult
+    Dim objMahnung As Quatero.Basis.Datenbank.SqlConnectResult
 
     Public Sub New()
         ' Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()
 
         ' Füge Code nach dem InitializeComponent()-Aufruf hinzu.
-        objMahnung = Basis.Datenbank.SQLConnect.GetDataEdit("SELECT Mahnstufe, Bezeichnung, Tage, Mahnkosten, [Word-Dokument] FROM Mahnstufen")
+        objMahnung = Quatero.Basis.Datenbank.SQLConnect.GetDataEdit("SELECT Mahnstufe, Bezeichnung, Tage, Mahnkosten, [Word-Dokument] FROM Mahnstufen")
         If objMahnung IsNot Nothing Then
             dataGrid.AutoGenerateColumns = True
             dataGrid.ItemsSource = objMahnung.DataTable.DefaultView

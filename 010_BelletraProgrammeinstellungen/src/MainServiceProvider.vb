@@ -1,6 +1,6 @@
 Imports System.ServiceModel
-Imports Belletra.Basis.WPF.BelletraWCFCommunication
-Imports Belletra.Basis.Vorgaben
+Imports Quatero.Basis.WPF.EvrovanWCFCommunication
+Imports Quatero.Basis.Vorgaben
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 ''' <summary>

@@ -5,7 +5,7 @@ Imports Belletra.Artikel.Allgemein
 Imports Belletra.Kasse
 Imports lorreZo
 Imports LibrasFTPDLL
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 Class MainWindow
 

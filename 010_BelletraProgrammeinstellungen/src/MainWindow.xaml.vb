@@ -1,11 +1,11 @@
 Imports System.Windows
-Imports Belletra.Basis
-Imports Belletra.Basis.WPF
-Imports Belletra.Basis.WPF.BelletraWCFCommunication
+Imports Quatero.Basis
+Imports Quatero.Basis.WPF
+Imports Quatero.Basis.WPF.EvrovanWCFCommunication
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 Partial Public Class MainWindow
-    Inherits BelletraWindow
+    Inherits EvrovanWindow
 
     Public Shared CurrentProgramOptionsMainWindow As MainWindow
 
@@ -17,16 +17,16 @@ Partial Public Class MainWindow
 
 
         System.Windows.Forms.Application.EnableVisualStyles()
-        Belletra.Basis.App.Softwarehaus = 1
-        Belletra.Basis.App.Softwarehaus = 1
+        Quatero.Basis.App.Softwarehaus = 1
+        Quatero.Basis.App.Softwarehaus = 1
 
         ' An empty company name from ProgInit falls back to a fixed default. Either way
         ' RegistryStr gets its company before Init and the GetSetting calls below.
-        If Belletra.Basis.Datentypen.UtilString.IsStringLeer(_ProgIn.RegistryFirma) Then
+        If Quatero.Basis.Datentypen.UtilString.IsStringLeer(_ProgIn.RegistryFirma) Then
             _ProgIn.RegistryFirma = "dordeRel-Buch"
-            Belletra.Basis.Registry.RegistryStr.RegistryFirma = "dordeRel-Buch"
+            Quatero.Basis.Registry.RegistryStr.RegistryFirma = "dordeRel-Buch"
         Else
-            Belletra.Basis.Registry.RegistryStr.RegistryFirma = _ProgIn.RegistryFirma
+            Quatero.Basis.Registry.RegistryStr.RegistryFirma = _ProgIn.RegistryFirma
         End If
 
         System.Windows.Forms.Application.EnableVisualStyles()
@@ -34,16 +34,16 @@ Partial Public Class MainWindow
         _ProgIn.Init()
         ' The local program path is the folder of the ProgrammMDE setting, not the folder of this
         ' executable.
-        Basis.App.ProgPfad.LokalerPfad = System.IO.Path.GetDirectoryName(Belletra.Basis.Registry.RegistryStr.GetSetting(Registry.RegistrySection.Allgemeine_Pfade, "ProgrammMDE"))
-        Belletra.Basis.App.ProgPfad.LokalerPfad = System.IO.Path.GetDirectoryName(Belletra.Basis.Registry.RegistryStr.GetSetting(Registry.RegistrySection.Allgemeine_Pfade, "ProgrammMDE"))
+        Quatero.Basis.App.ProgPfad.LokalerPfad = System.IO.Path.GetDirectoryName(Quatero.Basis.Registry.RegistryStr.GetSetting(Registry.RegistrySection.Allgemeine_Pfade, "ProgrammMDE"))
+        Quatero.Basis.App.ProgPfad.LokalerPfad = System.IO.Path.GetDirectoryName(Quatero.Basis.Registry.RegistryStr.GetSetting(Registry.RegistrySection.Allgemeine_Pfade, "ProgrammMDE"))
 
-        Belletra.Basis.Datenbank.SQLConnect.ConnectionString = Belletra.Basis.Datenbank.SqlHilf.GetSQLADOString(Belletra.Basis.Registry.RegistryStr.GetSetting(Registry.RegistrySection.Allgemeine_Pfade, "ODBC_Connect"), False)
-        Belletra.Basis.Datenbank.SQLConnect.ConnectionString = Belletra.Basis.Datenbank.SqlHilf.GetSQLADOString(Belletra.Basis.Registry.RegistryStr.GetSetting(Registry.RegistrySection.Allgemeine_Pfade, "ODBC_Connect"), False)
+        Quatero.Basis.Datenbank.SQLConnect.ConnectionString = Quatero.Basis.Datenbank.SqlHilf.GetSQLADOString(Quatero.Basis.Registry.RegistryStr.GetSetting(Registry.RegistrySection.Allgemeine_Pfade, "ODBC_Connect"), False)
+        Quatero.Basis.Datenbank.SQLConnect.ConnectionString = Quatero.Basis.Datenbank.SqlHilf.GetSQLADOString(Quatero.Basis.Registry.RegistryStr.GetSetting(Registry.RegistrySection.Allgemeine_Pfade, "ODBC_Connect"), False)
         ' Each data library gets the connection string derived from ODBC_Connect, all set before
         ' InitializeComponent builds the window.
-        Belletra.Faktura.Daten.DatenImportConnect.SetDBConnectString(Belletra.Basis.Datenbank.SQLConnect.GetConnectionString)
-        Belletra.Kasse.Daten.KasseConnect.SetDBConnectString(Belletra.Basis.Datenbank.SqlHilf.GetSQLADOString(Belletra.Basis.Registry.RegistryStr.GetSetting(Registry.RegistrySection.Allgemeine_Pfade, "ODBC_Connect"), False))
-        LiBraS.Artikel.Datenzugriff.clsDBConnect.ConnectString = Belletra.Basis.Datenbank.SQLConnect.ConnectionString
+        Belletra.Faktura.Daten.DatenImportConnect.SetDBConnectString(Quatero.Basis.Datenbank.SQLConnect.GetConnectionString)
+        Belletra.Kasse.Daten.KasseConnect.SetDBConnectString(Quatero.Basis.Datenbank.SqlHilf.GetSQLADOString(Quatero.Basis.Registry.RegistryStr.GetSetting(Registry.RegistrySection.Allgemeine_Pfade, "ODBC_Connect"), False))
+        LiBraS.Artikel.Datenzugriff.clsDBConnect.ConnectString = Quatero.Basis.Datenbank.SQLConnect.ConnectionString
 
 
         InitializeComponent()

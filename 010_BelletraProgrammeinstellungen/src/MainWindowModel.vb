@@ -6,10 +6,10 @@ Imports System.Windows.Controls
 Imports System.Windows.Input
 
 Imports Belletra.Programmeinstellungen.Schnittstellen
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.Datentypen
 
 Partial Public Class MainWindowModel
 	Inherits ViewModelNotifyPropertyChanged
@@ -74,7 +74,7 @@ Partial Public Class MainWindowModel
             VorgabeViewModel.RaiseEvent_MainWindowClosing(sender, e)
             VorgabeViewModel.ForceSave()
 
-            Dim clsAufrufe As New BelletraWpfAccessAufruf
+            Dim clsAufrufe As New EvrovanWpfAccessAufruf
 
             clsAufrufe.RunFunctionWithArgs("COM_ReInitGlobalVar",
                                             "╚",
@@ -128,7 +128,7 @@ Partial Public Class MainWindowModel
     End Sub
 
     Private Sub CmdSuchenExecute_ManageStatus()
-        BelletraUIWaitService.SetBusyState()
+        EvrovanUIWaitService.SetBusyState()
 
         Suchen()
     End Sub
@@ -267,7 +267,7 @@ Partial Public Class MainWindowModel
         End If
 
         If Not TreeViewItemToSelect Is Nothing Then
-            CurrentNavigatorTree.BelletraSelectedItem = TreeViewItemToSelect
+            CurrentNavigatorTree.EvrovanSelectedItem = TreeViewItemToSelect
             TreeViewItemToSelect.IsSelected = True
         End If
 
@@ -284,12 +284,12 @@ Partial Public Class MainWindowModel
         End Set
     End Property
 
-    Private _CurrentNavigatorTree As BelletraTreeView
-    Public Property CurrentNavigatorTree As BelletraTreeView
+    Private _CurrentNavigatorTree As EvrovanTreeView
+    Public Property CurrentNavigatorTree As EvrovanTreeView
         Get
             Return _CurrentNavigatorTree
         End Get
-        Set(ByVal value As BelletraTreeView)
+        Set(ByVal value As EvrovanTreeView)
             If Me._CurrentNavigatorTree Is value Then Return
             Me.SetAndNotify(Me._CurrentNavigatorTree, value, Function() Me.CurrentNavigatorTree)
         End Set
@@ -523,9 +523,9 @@ Partial Public Class MainWindowModel
 
     Public Function VSZTGetSelectedTreeItemText()
 
-        If CurrentNavigatorTree Is Nothing OrElse CurrentNavigatorTree.BelletraSelectedItem Is Nothing Then Return Nothing
+        If CurrentNavigatorTree Is Nothing OrElse CurrentNavigatorTree.EvrovanSelectedItem Is Nothing Then Return Nothing
 
-        Dim selectedItem As TreeViewItem = TryCast(CurrentNavigatorTree.BelletraSelectedItem, System.Windows.Controls.TreeViewItem)
+        Dim selectedItem As TreeViewItem = TryCast(CurrentNavigatorTree.EvrovanSelectedItem, System.Windows.Controls.TreeViewItem)
 
         If selectedItem Is Nothing Then Return Nothing
 
@@ -546,9 +546,9 @@ Partial Public Class MainWindowModel
 
     Public Function GetSelectedTreeItemText() As String Implements IMainWindowModel.GetSelectedTreeItemText
 
-        If CurrentNavigatorTree Is Nothing OrElse CurrentNavigatorTree.BelletraSelectedItem Is Nothing Then Return Nothing
+        If CurrentNavigatorTree Is Nothing OrElse CurrentNavigatorTree.EvrovanSelectedItem Is Nothing Then Return Nothing
 
-        Dim selectedItem As TreeViewItem = TryCast(CurrentNavigatorTree.BelletraSelectedItem, System.Windows.Controls.TreeViewItem)
+        Dim selectedItem As TreeViewItem = TryCast(CurrentNavigatorTree.EvrovanSelectedItem, System.Windows.Controls.TreeViewItem)
 
         If selectedItem Is Nothing Then Return Nothing
 

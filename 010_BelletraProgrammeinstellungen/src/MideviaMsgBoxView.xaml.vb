@@ -1,8 +1,8 @@
 Imports System.Collections.ObjectModel
 Imports System.Windows.Controls
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Registry
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Registry
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 ''' <summary>
@@ -12,7 +12,7 @@ Imports Belletra.Programmeinstellungen.Schnittstellen
 Public Class MideviaMsgBoxView
     Inherits Belletra.Programmeinstellungen.Schnittstellen.VorgabeViewControl
 
-    Private objFensteranzeigen As Basis.Datenbank.SqlConnectResult
+    Private objFensteranzeigen As Quatero.Basis.Datenbank.SqlConnectResult
 
     Public Sub New()
 
@@ -57,7 +57,7 @@ End Class
 ''' this station.
 ''' </summary>
 Public Class MideviaMsgBoxViewModel
-    Inherits Belletra.Basis.WPF.ViewModelNotifyPropertyChanged
+    Inherits Quatero.Basis.WPF.ViewModelNotifyPropertyChanged
 
     Private objMideviaMsgBoxAdapter As Belletra.Basis.tblSystem_Dialog_AntwortenTableAdapters.System_Dialog_AntwortenTableAdapter
     Private dtMideviaMsgBoxTable As Belletra.Basis.tblSystem_Dialog_Antworten.System_Dialog_AntwortenDataTable
@@ -80,7 +80,7 @@ Public Class MideviaMsgBoxViewModel
             Dim bLokal As Boolean = MeldungLokalNichtMehrZeigen(tempRow.ParentForm, tempRow.FormTag)
             If bAllePlätze = True OrElse bLokal = True Then
                 Dim tempUIModel As New Belletra.Programmeinstellungen.MideviaMsgBoxUIModel With {
-                    .BelletraUIModelList = tempModelList,
+                    .EvrovanUIModelList = tempModelList,
                     .ID = tempRow.ID,
                     .Formular = tempRow.ParentForm,
                     .Bereich = tempRow.FormTag,
@@ -93,7 +93,7 @@ Public Class MideviaMsgBoxViewModel
 
         ' Removing an entry from the list marks its table row as deleted; the adapter's Update on
         ' unload then deletes it in the database.
-        AddHandler tempModelList.ItemDeleted, New BelletraUIModelBaseObservableCollection(Of MideviaMsgBoxUIModel).ItemDeletedEventHandler(Sub(deletedItem As MideviaMsgBoxUIModel)
+        AddHandler tempModelList.ItemDeleted, New EvrovanUIModelBaseObservableCollection(Of MideviaMsgBoxUIModel).ItemDeletedEventHandler(Sub(deletedItem As MideviaMsgBoxUIModel)
                                                                                                                                             Dim row As Belletra.Basis.tblSystem_Dialog_Antworten.System_Dialog_AntwortenRow = dtMideviaMsgBoxTable.FindByID(deletedItem.ID)
                                                                                                                                             If row IsNot Nothing Then
                                                                                                                                                 row.Delete()
@@ -114,7 +114,7 @@ Public Class MideviaMsgBoxViewModel
         Dim tempLocalMeldungCollection As New Belletra.Programmeinstellungen.LocalMeldungCollection
 
         For i = 0 To UBound(regMng)
-            Dim tempMeldung = New Belletra.Programmeinstellungen.LocalMeldungModel With {.Name = Belletra.Basis.Datentypen.UtilString.NZ(regMng(i, 0)), .Wert = Belletra.Basis.Datentypen.UtilInt.NZ(regMng(i, 1))}
+            Dim tempMeldung = New Belletra.Programmeinstellungen.LocalMeldungModel With {.Name = Quatero.Basis.Datentypen.UtilString.NZ(regMng(i, 0)), .Wert = Quatero.Basis.Datentypen.UtilInt.NZ(regMng(i, 1))}
             ' KeyedCollection throws on a duplicate name; later duplicates are skipped and the
             ' first entry wins.
             Try
@@ -254,16 +254,16 @@ End Class
 ''' Collection für die Midevia MsgBox
 ''' </summary>
 Public Class MideviaMsgBoxUIModelCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of MideviaMsgBoxUIModel)
+    Inherits EvrovanUIModelBaseObservableCollection(Of MideviaMsgBoxUIModel)
 End Class
 
 ''' <summary>
 ''' One listed message; every property except Lokal maps to a table column.
 ''' </summary>
 Public Class MideviaMsgBoxUIModel
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
-    <BelletraUIModel(DataField:="ID", PrimaryKey:=True, NullAllowed:=False, UniqueField:=True)>
+    <EvrovanUIModel(DataField:="ID", PrimaryKey:=True, NullAllowed:=False, UniqueField:=True)>
     Public Property ID As Integer
         Get
             Return _ID
@@ -275,7 +275,7 @@ Public Class MideviaMsgBoxUIModel
     End Property
     Dim _ID As Integer
 
-    <BelletraUIModel(DataField:="ParentForm")>
+    <EvrovanUIModel(DataField:="ParentForm")>
     Public Property Formular As String
         Get
             Return _Formular
@@ -287,7 +287,7 @@ Public Class MideviaMsgBoxUIModel
     End Property
     Dim _Formular As String
 
-    <BelletraUIModel(DataField:="FormTag")>
+    <EvrovanUIModel(DataField:="FormTag")>
     Public Property Bereich As String
         Get
             Return _Bereich
@@ -299,7 +299,7 @@ Public Class MideviaMsgBoxUIModel
     End Property
     Dim _Bereich As String
 
-    <BelletraUIModel(DataField:="Meldungstext")>
+    <EvrovanUIModel(DataField:="Meldungstext")>
     Public Property Meldung As String
         Get
             Return _Meldung
@@ -311,7 +311,7 @@ Public Class MideviaMsgBoxUIModel
     End Property
     Dim _Meldung As String
 
-    <BelletraUIModel(DataField:="MeldungNichtMehrZeigen")>
+    <EvrovanUIModel(DataField:="MeldungNichtMehrZeigen")>
     Public Property FürAllePlätze As Boolean
         Get
             Return _FürAllePlätze
@@ -355,7 +355,7 @@ End Class
 ''' One registry entry for a locally suppressed message: key name and stored value.
 ''' </summary>
 Public Class LocalMeldungModel
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
 #Region "Primitive Properties"
 

@@ -1,5 +1,5 @@
 Imports Belletra.Programmeinstellungen.Schnittstellen
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 ''' <summary>
 ''' Declares no members. All behaviour comes from ViewModelNotifyPropertyChanged.

@@ -1,4 +1,4 @@
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 ''' <summary>
 ''' Offers the period choices for the ledger settings page. The list order here is the order the six

@@ -1,6 +1,6 @@
 Imports Belletra.Basis.tblAuftrag_Formular_Neu
 Imports Belletra.Basis.tblAuftrag_Formular_NeuTableAdapters
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 Public Class ModelRemissionDruck
     Inherits ViewModelNotifyPropertyChanged

@@ -1,4 +1,4 @@
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports System.Windows
 Imports System.ComponentModel
 
@@ -41,7 +41,7 @@ Public Class ModemBestViewModel
     '
     Private _BestellDateiEncoding As String
     '
-    Private objListeEncodings As List(Of Basis.Datentypen.clsKeyValue)
+    Private objListeEncodings As List(Of Quatero.Basis.Datentypen.clsKeyValue)
     '
     Private _Passwort As String
     Private _VN_Eigen As String
@@ -124,23 +124,23 @@ Public Class ModemBestViewModel
             ' Instant-request and department flags are stored under per-wholesaler keys.
             ' Umbreit has no department key and Anabel no instant-request key; any other
             ' Zielformat stores neither.
-            Basis.Vorgaben.VorgabeBool.SaveVorgabewert("Sofortanfrage_Umbreit", SofortanfrageVerwenden)
+            Quatero.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("Sofortanfrage_Umbreit", SofortanfrageVerwenden)
             '
         ElseIf Zielformat = "K&V/KNO" Then
             '
-            Basis.Vorgaben.VorgabeBool.SaveVorgabewert("Sofortanfrage_KNV", SofortanfrageVerwenden)
+            Quatero.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("Sofortanfrage_KNV", SofortanfrageVerwenden)
             '
-            Basis.Vorgaben.VorgabeBool.SaveVorgabewert("AbteilungInBWASatzKNO", AbteilungInBwaSatz)
+            Quatero.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("AbteilungInBWASatzKNO", AbteilungInBwaSatz)
             '
         ElseIf Zielformat = "Bratavan" Then
             '
-            Basis.Vorgaben.VorgabeBool.SaveVorgabewert("Sofortanfrage_Bratavan", SofortanfrageVerwenden)
+            Quatero.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("Sofortanfrage_Bratavan", SofortanfrageVerwenden)
             '
-            Basis.Vorgaben.VorgabeBool.SaveVorgabewert("AbteilungInBWASatzBratavan", AbteilungInBwaSatz)
+            Quatero.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("AbteilungInBWASatzBratavan", AbteilungInBwaSatz)
             '
         ElseIf Zielformat = "Anabel" Then
             '
-            Basis.Vorgaben.VorgabeBool.SaveVorgabewert("AbteilungInBWASatzAnabel", AbteilungInBwaSatz)
+            Quatero.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("AbteilungInBWASatzAnabel", AbteilungInBwaSatz)
             '
         End If
         '
@@ -148,12 +148,12 @@ Public Class ModemBestViewModel
             ' K&V/KNO uses the key BestDateiEncoding_KNO, matching LoadData. CInt needs a code
             ' page number in text form such as "1252". Text that is not a number makes it
             ' throw, after the row above has already been written.
-            Basis.Vorgaben.VorgabeInt.SaveVorgabewert("BestDateiEncoding_KNO", CInt(BestellDateiEncoding))
+            Quatero.Basis.Vorgaben.VorgabeInt.SaveVorgabewert("BestDateiEncoding_KNO", CInt(BestellDateiEncoding))
         Else
             ' For other formats the key is built from the name, e.g. Zielformat "Bratavan" gives
             ' BestDateiEncoding_Bratavan. Renaming a format leaves its stored encoding under the
             ' old key.
-            Basis.Vorgaben.VorgabeInt.SaveVorgabewert("BestDateiEncoding_" & Zielformat, CInt(BestellDateiEncoding))
+            Quatero.Basis.Vorgaben.VorgabeInt.SaveVorgabewert("BestDateiEncoding_" & Zielformat, CInt(BestellDateiEncoding))
         End If
         '
         If BwaFormatVisibility = Visibility.Visible Then Basis.Variables.GlobalVar.IBUSenden_BWAFormat = BwaFormatVerwenden
@@ -216,9 +216,9 @@ Public Class ModemBestViewModel
         If Zielformat = "K&V/KNO" Then
             ' Falls back to code page 1252 when nothing is stored. The reset command uses the
             ' same value.
-            BestellDateiEncoding = CStr(Basis.Vorgaben.VorgabeInt.GetVorgabewert("BestDateiEncoding_KNO", 1252, True))
+            BestellDateiEncoding = CStr(Quatero.Basis.Vorgaben.VorgabeInt.GetVorgabewert("BestDateiEncoding_KNO", 1252, True))
         Else
-            BestellDateiEncoding = CStr(Basis.Vorgaben.VorgabeInt.GetVorgabewert("BestDateiEncoding_" & Zielformat, 1252, True))
+            BestellDateiEncoding = CStr(Quatero.Basis.Vorgaben.VorgabeInt.GetVorgabewert("BestDateiEncoding_" & Zielformat, 1252, True))
         End If
         ' Only these formats turn the label-printing fields on. Other formats leave
         ' EtikettenDruckVisibility as it is.
@@ -369,17 +369,17 @@ Public Class ModemBestViewModel
         End Get
     End Property
     '
-    Public ReadOnly Property ListeEncodings As List(Of Basis.Datentypen.clsKeyValue)
+    Public ReadOnly Property ListeEncodings As List(Of Quatero.Basis.Datentypen.clsKeyValue)
         Get
             If objListeEncodings Is Nothing Then
                 ' Built once from the encodings the framework reports. The key is the numeric
                 ' code page, the value the display name.
                 Dim objEncodingList = System.Text.Encoding.GetEncodings
                 '
-                objListeEncodings = New List(Of Basis.Datentypen.clsKeyValue)
+                objListeEncodings = New List(Of Quatero.Basis.Datentypen.clsKeyValue)
                 '
                 For Each objEncode In objEncodingList
-                    objListeEncodings.Add(New Basis.Datentypen.clsKeyValue(objEncode.CodePage, objEncode.DisplayName))
+                    objListeEncodings.Add(New Quatero.Basis.Datentypen.clsKeyValue(objEncode.CodePage, objEncode.DisplayName))
                 Next
             End If
             ' Sorted by display name and returned as a new list on every read, so the cached
@@ -634,7 +634,7 @@ Public Class ModemBestViewModel
                 ' global flags until SaveData runs.
                 If _CmdStandardwerteModemSetzen Is Nothing Then _CmdStandardwerteModemSetzen = New UiDelegateCommand(Sub(parameter As String)
                                                                                                                          '
-                                                                                                                         If Basis.Forms.BelletraMsgBox.Show("Sind Sie sicher, dass die Standardwerte gesetzt werden sollen? Die bisherige Konfiguration wird dadurch eventuell überschrieben und ist nicht wiederherstellbar.", Basis.Forms.BelletraMsgBoxStyle.YesNo, "Standardwerte wiederherstellen", "Abbrechen", "ProgEinstellungen", "Modem.Best", "Standardwerte setzen") = Basis.Forms.BelletraMsgBoxResult.Yes Then
+                                                                                                                         If Quatero.Basis.Forms.EvrovanMsgBox.Show("Sind Sie sicher, dass die Standardwerte gesetzt werden sollen? Die bisherige Konfiguration wird dadurch eventuell überschrieben und ist nicht wiederherstellbar.", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Standardwerte wiederherstellen", "Abbrechen", "ProgEinstellungen", "Modem.Best", "Standardwerte setzen") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
                                                                                                                              '
                                                                                                                              Uebermittlung = "Abholername"
                                                                                                                              '
@@ -647,41 +647,41 @@ Public Class ModemBestViewModel
                                                                                                                                  Case "BAG", "IBU"
                                                                                                                                      ' In every branch that sets it, VN_Eigen comes from
                                                                                                                                      ' the stored value FirmaVN.
-                                                                                                                                     VN_Eigen = Basis.Vorgaben.VorgabeStr.GetVorgabewert("FirmaVN", "")
+                                                                                                                                     VN_Eigen = Quatero.Basis.Vorgaben.VorgabeStr.GetVorgabewert("FirmaVN", "")
                                                                                                                                      '
                                                                                                                                  Case "KNO", "K&V/KNO"
-                                                                                                                                     VN_Eigen = Basis.Vorgaben.VorgabeStr.GetVorgabewert("FirmaVN", "")
+                                                                                                                                     VN_Eigen = Quatero.Basis.Vorgaben.VorgabeStr.GetVorgabewert("FirmaVN", "")
                                                                                                                                      VN_Empfaenger = "13540"
                                                                                                                                      VN_Empf_VerlagBest = "75269"
                                                                                                                                  Case "K&V"
-                                                                                                                                     VN_Eigen = Basis.Vorgaben.VorgabeStr.GetVorgabewert("FirmaVN", "")
+                                                                                                                                     VN_Eigen = Quatero.Basis.Vorgaben.VorgabeStr.GetVorgabewert("FirmaVN", "")
                                                                                                                                      VN_Empfaenger = "13550"
                                                                                                                                      VN_Empf_VerlagBest = "75270"
                                                                                                                                  Case "Könemann"
-                                                                                                                                     VN_Eigen = Basis.Vorgaben.VorgabeStr.GetVorgabewert("FirmaVN", "")
+                                                                                                                                     VN_Eigen = Quatero.Basis.Vorgaben.VorgabeStr.GetVorgabewert("FirmaVN", "")
                                                                                                                                      VN_Empfaenger = "13993"
                                                                                                                                  Case "Umbreit"
-                                                                                                                                     VN_Eigen = Basis.Vorgaben.VorgabeStr.GetVorgabewert("FirmaVN", "")
+                                                                                                                                     VN_Eigen = Quatero.Basis.Vorgaben.VorgabeStr.GetVorgabewert("FirmaVN", "")
                                                                                                                                      VN_Empfaenger = "13540"
                                                                                                                                  ' Wehling, like any unlisted format, gets only the
                                                                                                                                  ' common Uebermittlung and encoding reset.
                                                                                                                                  Case "Wehling"
                                                                                                                                      '
                                                                                                                                  Case "Bratavan"
-                                                                                                                                     VN_Eigen = Basis.Vorgaben.VorgabeStr.GetVorgabewert("FirmaVN", "")
+                                                                                                                                     VN_Eigen = Quatero.Basis.Vorgaben.VorgabeStr.GetVorgabewert("FirmaVN", "")
                                                                                                                                      VN_Empfaenger = "13931"
                                                                                                                                  ' Anabel sets VN_Empf_VerlagBest but leaves
                                                                                                                                  ' VN_Empfaenger as it was.
                                                                                                                                  Case "Anabel"
-                                                                                                                                     VN_Eigen = Basis.Vorgaben.VorgabeStr.GetVorgabewert("FirmaVN", "")
+                                                                                                                                     VN_Eigen = Quatero.Basis.Vorgaben.VorgabeStr.GetVorgabewert("FirmaVN", "")
                                                                                                                                      VN_Empf_VerlagBest = "99999"
                                                                                                                                  Case "BAG+Umb.", "IBU+Umb."
-                                                                                                                                     VN_Eigen = Basis.Vorgaben.VorgabeStr.GetVorgabewert("FirmaVN", "")
+                                                                                                                                     VN_Eigen = Quatero.Basis.Vorgaben.VorgabeStr.GetVorgabewert("FirmaVN", "")
                                                                                                                                  Case "Asaph"
-                                                                                                                                     VN_Eigen = Basis.Vorgaben.VorgabeStr.GetVorgabewert("FirmaVN", "")
+                                                                                                                                     VN_Eigen = Quatero.Basis.Vorgaben.VorgabeStr.GetVorgabewert("FirmaVN", "")
                                                                                                                                      BestellDatei = "C:\TEMP\LiBraS_[TS].BWA"
                                                                                                                                  Case "ICM"
-                                                                                                                                     VN_Eigen = Basis.Vorgaben.VorgabeStr.GetVorgabewert("FirmaVN", "")
+                                                                                                                                     VN_Eigen = Quatero.Basis.Vorgaben.VorgabeStr.GetVorgabewert("FirmaVN", "")
                                                                                                                                      BestellDatei = "C:\TEMP\BWA_[TS].txt"
                                                                                                                                  Case Else
                                                                                                                                      '

@@ -1,14 +1,14 @@
 Option Strict On
 Imports System.Windows
 Imports System.Windows.Input
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank.SQLConnect
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank.SQLConnect
+Imports Quatero.Basis.Forms
 Imports Belletra.Basis.Logging
-Imports Belletra.Basis.Registry
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.WPF
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Registry
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.WPF
+Imports Quatero.Basis.Datentypen
 
 ''' <summary>
 ''' Backs the module-version settings page. Each module is an Integer where 0 selects the old
@@ -159,7 +159,7 @@ Public Class ModulversionViewModel
                     ' the old module. An empty table, a single InventurID or a null result lets it
                     ' through.
                     If dt IsNot Nothing AndAlso dt.Rows.Count > 1 Then
-                        BelletraWpfMsgBox.ShowSimple($"Sie haben bereits eine Inventur in Version 2 gestartet/abgeschlossen.{vbNewLine}Zurückstellen auf das alte Inventurmodul ist nicht mehr möglich.", "Kompatibilitätsproblem", "OK")
+                        EvrovanWpfMsgBox.ShowSimple($"Sie haben bereits eine Inventur in Version 2 gestartet/abgeschlossen.{vbNewLine}Zurückstellen auf das alte Inventurmodul ist nicht mehr möglich.", "Kompatibilitätsproblem", "OK")
                         System.Windows.Application.Current.Dispatcher.BeginInvoke(Sub()
                                                                                       SetAndNotify(_SelectedValueInventur, _SelectedValueInventur, Function() SelectedValueInventur)
                                                                                   End Sub)
@@ -170,7 +170,7 @@ Public Class ModulversionViewModel
                     End If
                 ElseIf value <> 0 Then
                     If SelectedValueDiverseListen = 0 Then
-                        BelletraWpfMsgBox.ShowSimple($"Die neuen Diversen Listen wurden aktiviert, da diese für die neue Inventur vorausgesetzt werden.", "Diverse Listen", "OK")
+                        EvrovanWpfMsgBox.ShowSimple($"Die neuen Diversen Listen wurden aktiviert, da diese für die neue Inventur vorausgesetzt werden.", "Diverse Listen", "OK")
                         ' Goes through the property, so any logic in the DiverseListen setter runs
                         ' too.
                         SelectedValueDiverseListen = -1
@@ -232,11 +232,11 @@ Public Class ModulversionViewModel
                             ' switch back; any other result turns ELS V2 on before the BETA
                             ' confirmation.
                             If SelectedValueELSV2 = 0 Then
-                                Dim ergebnis = BelletraWpfMsgBox.Show("Vorgaben", "Bestellbuch V2", "Achtung: Die Das Bestellbuch 2.0 funktioniert nur wenn auch ELS V2 aktiv ist. Soll ELS V2 ebenfalls aktiviert werden?",
+                                Dim ergebnis = EvrovanWpfMsgBox.Show("Vorgaben", "Bestellbuch V2", "Achtung: Die Das Bestellbuch 2.0 funktioniert nur wenn auch ELS V2 aktiv ist. Soll ELS V2 ebenfalls aktiviert werden?",
                                                                  "Bestellbuch 2.0", "ELS 2.0 aktivieren", "Abbrechen",
-                                                                 BelletraWpfMsgBox.TypMsgBoxSpeicherOptionen.Keine, BelletraWpfMsgBox.FocusedButton.btn2, BelletraWpfMsgBox.MsgBoxStyle.Standard)
+                                                                 EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.Keine, EvrovanWpfMsgBox.FocusedButton.btn2, EvrovanWpfMsgBox.MsgBoxStyle.Standard)
 
-                                If ergebnis = BelletraWpfMsgBox.Buttons.btn2 Then
+                                If ergebnis = EvrovanWpfMsgBox.Buttons.btn2 Then
                                     System.Windows.Application.Current.Dispatcher.BeginInvoke(Sub()
                                                                                                   SetAndNotify(_SelectedValueBestellbuch, _SelectedValueBestellbuch, Function() SelectedValueBestellbuch)
                                                                                               End Sub)
@@ -251,11 +251,11 @@ Public Class ModulversionViewModel
                             ' ELS V2 may already have been switched to -1 above. If this BETA
                             ' confirmation is cancelled, only Bestellbuch is rolled back and ELS
                             ' V2 stays on.
-                            Dim result = BelletraWpfMsgBox.Show("Vorgaben", "Bestellbuch V2", "Achtung: Die Das Bestellbuch 2.0 befindet sich aktuell im Teststadium (BETA). Wirklich fortfahren",
+                            Dim result = EvrovanWpfMsgBox.Show("Vorgaben", "Bestellbuch V2", "Achtung: Die Das Bestellbuch 2.0 befindet sich aktuell im Teststadium (BETA). Wirklich fortfahren",
                                                                            "Bestellbuch 2.0", "Bestellbuch 2.0 aktivieren", "Abbrechen",
-                                                                           BelletraWpfMsgBox.TypMsgBoxSpeicherOptionen.Keine, BelletraWpfMsgBox.FocusedButton.btn2, BelletraWpfMsgBox.MsgBoxStyle.Standard)
+                                                                           EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.Keine, EvrovanWpfMsgBox.FocusedButton.btn2, EvrovanWpfMsgBox.MsgBoxStyle.Standard)
 
-                            If result = BelletraWpfMsgBox.Buttons.btn2 Then
+                            If result = EvrovanWpfMsgBox.Buttons.btn2 Then
                                 System.Windows.Application.Current.Dispatcher.BeginInvoke(Sub()
                                                                                               SetAndNotify(_SelectedValueBestellbuch, _SelectedValueBestellbuch, Function() SelectedValueBestellbuch)
                                                                                           End Sub)
@@ -292,10 +292,10 @@ Public Class ModulversionViewModel
                         If Not Loading Then
                             ' BETA confirmation: btn2 rolls the switch back, any other result
                             ' stores -1.
-                            Dim result = BelletraWpfMsgBox.Show("Vorgaben", "Statistik V2", "Achtung: Die Statistik 2.0 befindet sich aktuell im Teststadium (BETA). Wirklich fortfahren",
+                            Dim result = EvrovanWpfMsgBox.Show("Vorgaben", "Statistik V2", "Achtung: Die Statistik 2.0 befindet sich aktuell im Teststadium (BETA). Wirklich fortfahren",
                                "Statistik 2.0", "Statistik 2.0 aktivieren", "Abbrechen",
-                               BelletraWpfMsgBox.TypMsgBoxSpeicherOptionen.Keine, BelletraWpfMsgBox.FocusedButton.btn2, BelletraWpfMsgBox.MsgBoxStyle.Standard)
-                            If result = BelletraWpfMsgBox.Buttons.btn2 Then
+                               EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.Keine, EvrovanWpfMsgBox.FocusedButton.btn2, EvrovanWpfMsgBox.MsgBoxStyle.Standard)
+                            If result = EvrovanWpfMsgBox.Buttons.btn2 Then
                                 System.Windows.Application.Current.Dispatcher.BeginInvoke(Sub()
                                                                                               SetAndNotify(_SelectedValueStatistik, _SelectedValueStatistik, Function() SelectedValueStatistik)
                                                                                           End Sub)
@@ -321,10 +321,10 @@ Public Class ModulversionViewModel
                         If Not Loading Then
                             ' Same confirmation and rollback as Statistik, for the preview version
                             ' of SWE.
-                            Dim result = BelletraWpfMsgBox.Show("Vorgaben", "SWE V2", "Achtung: Der Schnellwareneingang 2.0 befindet sich aktuell in einer 'So wird er sein' Ansichtsversion. Wirklich fortfahren",
+                            Dim result = EvrovanWpfMsgBox.Show("Vorgaben", "SWE V2", "Achtung: Der Schnellwareneingang 2.0 befindet sich aktuell in einer 'So wird er sein' Ansichtsversion. Wirklich fortfahren",
                                "SWE 2.0", "SWE 2.0 aktivieren", "Abbrechen",
-                               BelletraWpfMsgBox.TypMsgBoxSpeicherOptionen.Keine, BelletraWpfMsgBox.FocusedButton.btn2, BelletraWpfMsgBox.MsgBoxStyle.Standard)
-                            If result = BelletraWpfMsgBox.Buttons.btn2 Then
+                               EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.Keine, EvrovanWpfMsgBox.FocusedButton.btn2, EvrovanWpfMsgBox.MsgBoxStyle.Standard)
+                            If result = EvrovanWpfMsgBox.Buttons.btn2 Then
                                 System.Windows.Application.Current.Dispatcher.BeginInvoke(Sub()
                                                                                               SetAndNotify(_SelectedValueSWE, _SelectedValueSWE, Function() SelectedValueSWE)
                                                                                           End Sub)
@@ -431,16 +431,16 @@ Public Class ModulversionViewModel
                                 If IO.File.Exists(quellegalrivikStandalone) Then
                                     'Vorgaben ins Libras kopieren mit LibrasNeustart
 
-                                    Dim wartefenster As New BelletraWarteFenster
+                                    Dim wartefenster As New EvrovanWarteFenster
                                     ' StartAsync shows the wait window without blocking the
                                     ' migration call that follows.
-                                    wartefenster.StartAsync(BelletraWarteFensterAnimationen.eis, "GALRIVIK Daten werden migriert. Bitte warten...")
+                                    wartefenster.StartAsync(EvrovanWarteFensterAnimationen.eis, "GALRIVIK Daten werden migriert. Bitte warten...")
                                     ' Migration runs while the wait window is shown. On failure
                                     ' the window is closed only after the error message call, and
                                     ' the selection is rolled back.
                                     Dim ergebnisErstellung = LiBraSUpdateHandler.MigrateGalrivikV2FromStandaloneToLibras(standAlonePath)
                                     If Not ergebnisErstellung.ok Then
-                                        BelletraWpfMsgBox.ShowSimple($"Fehler beim Migrieren der GALRIVIK Einstellungen{vbNewLine}Grund: {ergebnisErstellung.Message}", "Migrationsfehler", "OK")
+                                        EvrovanWpfMsgBox.ShowSimple($"Fehler beim Migrieren der GALRIVIK Einstellungen{vbNewLine}Grund: {ergebnisErstellung.Message}", "Migrationsfehler", "OK")
                                         System.Windows.Application.Current.Dispatcher.BeginInvoke(Sub()
                                                                                                       SetAndNotify(_SelectedValueGalrivikV2, _SelectedValueGalrivikV2, Function() SelectedValueGalrivikV2)
                                                                                                       ' The extra Notify raises the change for
@@ -458,7 +458,7 @@ Public Class ModulversionViewModel
                                     ' The executable is missing at the registry path, so the
                                     ' switch is refused and rolled back. No wait window has been
                                     ' opened on this path.
-                                    BelletraWpfMsgBox.ShowOK($"Die {GalrivikActiveExeName} aus dem ermittelten Startpfad {quellegalrivikStandalone} existiert nicht. Bitte informieren sie den DORDEREL Support")
+                                    EvrovanWpfMsgBox.ShowOK($"Die {GalrivikActiveExeName} aus dem ermittelten Startpfad {quellegalrivikStandalone} existiert nicht. Bitte informieren sie den DORDEREL Support")
                                     System.Windows.Application.Current.Dispatcher.BeginInvoke(Sub()
                                                                                                   SetAndNotify(_SelectedValueGalrivikV2, _SelectedValueGalrivikV2, Function() SelectedValueGalrivikV2)
                                                                                                   Notify(Function() SelectedValueGalrivikV2)
@@ -467,7 +467,7 @@ Public Class ModulversionViewModel
                                 End If
 
                             Else
-                                BelletraWpfMsgBox.ShowOK("ACHTUNG: Umstellung nicht erfolgreich. Bitte die alte GALRIVIK Version aktualisieren, GALRIVIK einmal starten, wieder schließen und die Umstellung wiederholen")
+                                EvrovanWpfMsgBox.ShowOK("ACHTUNG: Umstellung nicht erfolgreich. Bitte die alte GALRIVIK Version aktualisieren, GALRIVIK einmal starten, wieder schließen und die Umstellung wiederholen")
                                 System.Windows.Application.Current.Dispatcher.BeginInvoke(Sub()
                                                                                               SetAndNotify(_SelectedValueGalrivikV2, _SelectedValueGalrivikV2, Function() SelectedValueGalrivikV2)
                                                                                               Notify(Function() SelectedValueGalrivikV2)
@@ -477,7 +477,7 @@ Public Class ModulversionViewModel
                             ' Reached only after a successful migration. The desktop link prompt
                             ' and the confirmation both come before the field is set to -1.
                             GenerateDesktopLink()
-                            BelletraWpfMsgBox.ShowOK("GALRIVIK 2.0 wurde aktiviert. Sollte GALRIVIK ohne hinterlegte Datenbanken starten, wenden Sie sich bitte an den DORDEREL Support.")
+                            EvrovanWpfMsgBox.ShowOK("GALRIVIK 2.0 wurde aktiviert. Sollte GALRIVIK ohne hinterlegte Datenbanken starten, wenden Sie sich bitte an den DORDEREL Support.")
                         End If
                 End Select
                 ' For -1 outside Loading this line is reached only after migration succeeded.
@@ -495,10 +495,10 @@ Public Class ModulversionViewModel
     ''' link can be recreated without switching GALRIVIK again.
     ''' </summary>
     Private Sub GenerateDesktopLink()
-        Dim result = BelletraWpfMsgBox.ShowSimple("Soll eins Desktopverknüpfung erstellt werden?", "GALRIVIK V2 Desktopverknüfung",
+        Dim result = EvrovanWpfMsgBox.ShowSimple("Soll eins Desktopverknüpfung erstellt werden?", "GALRIVIK V2 Desktopverknüfung",
                                            "Verknüpfung auf Desktop erstellen", "Keine Verknüpfung erzeugen")
         ' Any result other than btn1 creates no link.
-        If result = BelletraWpfMsgBox.Buttons.btn1 Then
+        If result = EvrovanWpfMsgBox.Buttons.btn1 Then
             LiBraSUpdateHandler.GenerateGALRIVIKDesktopLink(True)
         End If
     End Sub
@@ -546,7 +546,7 @@ Public Class ModulversionViewModel
                             ' Empty credentials or the placeholder XXXXX only produce a warning.
                             ' The switch is still stored.
                             If IsStringLeer(FTPUser) Or FTPUser = "XXXXX" Then
-                                BelletraWpfMsgBox.ShowOK($"Achtung: Es wurden noch keine Zugangsdaten eingetragen unter{vbNewLine}""Modem.Best -> BAG/IBU Einstellungen-> GelebeSeiten / Preisreferenz"".{vbNewLine}{vbNewLine}Bitte Zugangsdaten eintragen, andernfalls kann der Preisreferenzfeed nicht funktionieren.",
+                                EvrovanWpfMsgBox.ShowOK($"Achtung: Es wurden noch keine Zugangsdaten eingetragen unter{vbNewLine}""Modem.Best -> BAG/IBU Einstellungen-> GelebeSeiten / Preisreferenz"".{vbNewLine}{vbNewLine}Bitte Zugangsdaten eintragen, andernfalls kann der Preisreferenzfeed nicht funktionieren.",
                                                        "Preisreferenzfeed 2.0")
                             End If
                         End If
@@ -586,10 +586,10 @@ Public Class ModulversionViewModel
     Private Function UpdateKasseTables() As Boolean
         ' Only Yes continues. No and Cancel both return False, and the setter then rolls the
         ' selection back.
-        If BelletraMsgBox.Show("Soll die neue Kasse jetzt aktiviert werden? Daten werden anschließend automatisch neu geordnet.",
-                                    BelletraMsgBoxStyle.YesNoCancel Or BelletraMsgBoxStyle.ModuleSpecific,
+        If EvrovanMsgBox.Show("Soll die neue Kasse jetzt aktiviert werden? Daten werden anschließend automatisch neu geordnet.",
+                                    EvrovanMsgBoxStyle.YesNoCancel Or EvrovanMsgBoxStyle.ModuleSpecific,
                                     "Neue Kasse aktivieren", "Nicht aktivieren", "ProgEinstellungen", "TextLöschen",
-                                    "Kasse aktivieren Frage") = BelletraMsgBoxResult.Yes Then
+                                    "Kasse aktivieren Frage") = EvrovanMsgBoxResult.EvrovanYes Then
             ' Logged before any table is touched, so the log shows the activation even if a later
             ' statement stops it.
             Anlegen("Kasse V2 wird aktiviert", LibrasModul.Prozessierung, Wichtigkeit.Normal, LogEintragDebugLevel.Standard)
@@ -598,8 +598,8 @@ Public Class ModulversionViewModel
             ' uses the tables. Most touch only NULL rows, so a repeated activation leaves filled
             ' rows alone. The AbschlussGebucht update marks every receipt still at 0 as -1, and
             ' the Vorgaben update rewrites KasseMitInitialien to -1 on every run.
-            Dim Wartefenster As New BelletraWarteFenster
-            Wartefenster.Start(BelletraWarteFensterAnimationen.ClassicWatch, "Datenbank wird neu organisiert")
+            Dim Wartefenster As New EvrovanWarteFenster
+            Wartefenster.Start(EvrovanWarteFensterAnimationen.ClassicWatch, "Datenbank wird neu organisiert")
 
             'set Abschlussdaten.Belegdatum leer to 01.01.1900
             RunSql("UPDATE Kasse_AbschlussDaten SET BelegDatum='01.01.1900' WHERE BelegDatum is null", True, True, 30)

@@ -1,6 +1,6 @@
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.Datenbank
 
 Public Class MwstView
     Inherits VorgabeViewControl
@@ -33,7 +33,7 @@ Public Class MwstViewModel
             SetAndNotify(Function() Halb, _Halb, value)
             ' The message comes first because the UPDATE below touches every Adressen row and can
             ' take some time.
-            BelletraWpfMsgBox.Show("Vorgaben", "MwstÄndern", "Datenbank wird nach dem Klicken auf OK aktualisiert, dieser Vorgang kann einige Sekunden dauern.", "Mwst Ändern", "OK")
+            EvrovanWpfMsgBox.Show("Vorgaben", "MwstÄndern", "Datenbank wird nach dem Klicken auf OK aktualisiert, dieser Vorgang kann einige Sekunden dauern.", "Mwst Ändern", "OK")
             ' The WHERE clause skips records that already hold the new rate.
             SQLConnect.RunSql("UPDATE Adressen SET LS_MWSTSatz_halb = " + Replace(value / 100, ",", ".") + " WHERE LS_MWSTSatz_Halb <> " + Replace(value / 100, ",", "."), True, True, 30)
         End Set
@@ -52,7 +52,7 @@ Public Class MwstViewModel
                 Return
             End If
             SetAndNotify(Function() Voll, _Voll, value)
-            BelletraWpfMsgBox.Show("Vorgaben", "MwstÄndern", "Datenbank wird nach dem Klicken auf OK aktualisiert, dieser Vorgang kann einige Sekunden dauern.", "Mwst Ändern", "OK")
+            EvrovanWpfMsgBox.Show("Vorgaben", "MwstÄndern", "Datenbank wird nach dem Klicken auf OK aktualisiert, dieser Vorgang kann einige Sekunden dauern.", "Mwst Ändern", "OK")
             SQLConnect.RunSql("UPDATE Adressen SET LS_MWSTSatz_Voll = " + Replace(value / 100, ",", ".") + " WHERE LS_MWSTSatz_Voll <> " + Replace(value / 100, ",", "."), True, True, 30)
         End Set
     End Property

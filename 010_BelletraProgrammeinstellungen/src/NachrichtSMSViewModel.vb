@@ -1,9 +1,9 @@
 Imports System.Data.OleDb
 Imports System.Windows.Forms
 Imports System.ComponentModel
-Imports Belletra.Basis
+Imports Quatero.Basis
 Imports Belletra.Basis.WPF.ExtensionHelperClass
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports System.Windows.Input
 Imports BelleTra.Adressen.Allgemein
 Imports Belletra.Programmeinstellungen.Schnittstellen

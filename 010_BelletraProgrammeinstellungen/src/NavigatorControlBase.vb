@@ -1,4 +1,4 @@
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports System.ComponentModel
 Imports Belletra.Basis.WPF.UtilProperty
 Imports System.Windows.Controls
@@ -23,12 +23,12 @@ Public Class NavigatorControlBase
         End Set
     End Property
 
-    Public Shared ReadOnly CurrentNavigatorTreeProperty As DependencyProperty = DependencyProperty.Register("CurrentNavigatorTree", GetType(BelletraTreeView), GetType(NavigatorControlBase), New PropertyMetadata(Nothing))
-    Public Property CurrentNavigatorTree As Basis.WPF.BelletraTreeView
+    Public Shared ReadOnly CurrentNavigatorTreeProperty As DependencyProperty = DependencyProperty.Register("CurrentNavigatorTree", GetType(EvrovanTreeView), GetType(NavigatorControlBase), New PropertyMetadata(Nothing))
+    Public Property CurrentNavigatorTree As Quatero.Basis.WPF.EvrovanTreeView
         Get
             Return GetValue(NavigatorControlBase.CurrentNavigatorTreeProperty)
         End Get
-        Set(value As Basis.WPF.BelletraTreeView)
+        Set(value As Quatero.Basis.WPF.EvrovanTreeView)
             SetValue(CurrentNavigatorTreeProperty, value)
         End Set
     End Property
@@ -52,7 +52,7 @@ Public Class NavigatorControlBase
                         ' and the page is built from it below. With a debugger attached, the
                         ' licence check is skipped.
                         If item.Tag.Name = "CallCenterView" AndAlso GlobalVar.LiBraSRegistierung.CallCenter = False AndAlso Not System.Diagnostics.Debugger.IsAttached Then
-                            Basis.WPF.BelletraWpfMsgBox.Show("Vorgaben", "CallCenter", "In die Einstellungen kommen Sie nur, wenn Sie das Call Center Modul erworben haben", "CallCenter nicht erworben", "OK")
+                            Quatero.Basis.WPF.EvrovanWpfMsgBox.Show("Vorgaben", "CallCenter", "In die Einstellungen kommen Sie nur, wenn Sie das Call Center Modul erworben haben", "CallCenter nicht erworben", "OK")
                             ' The previous page stays visible while the selection remains changed.
                             Return
                         End If

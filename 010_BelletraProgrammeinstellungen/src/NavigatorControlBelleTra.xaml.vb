@@ -1,5 +1,5 @@
 Imports System.Windows
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 ''' <summary>
 ''' Interaktionslogik für NavigatorControlBelleTra.xaml

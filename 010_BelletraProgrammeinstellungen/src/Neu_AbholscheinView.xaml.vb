@@ -1,7 +1,7 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
 Imports Belletra.Basis.Variables
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis.Registry
 
 Public Class Neu_AbholscheinView
     Private objVorlage As SqlConnectResult
@@ -151,13 +151,13 @@ Public Class AbholscheinViewModel
 End Class
 
 Public Class AuftragFormularVorlagenCollection
-    Inherits WPF.BelletraUIModelBaseObservableCollection(Of VorlagenObjekt)
+    Inherits WPF.EvrovanUIModelBaseObservableCollection(Of VorlagenObjekt)
 
 End Class
 
 
 Public Class VorlagenObjekt
-    Inherits WPF.BelletraUIModelBase
+    Inherits WPF.EvrovanUIModelBase
 
     Public Property FormularNr As Integer
     Public Property FormularText As String

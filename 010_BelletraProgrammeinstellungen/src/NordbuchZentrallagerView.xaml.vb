@@ -1,8 +1,8 @@
 Imports System.Windows
 Imports System.Windows.Input
 Imports Belletra.Programmeinstellungen.Schnittstellen
-Imports Belletra.Basis.WPF
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.WPF
+Imports Quatero.Basis.Datentypen
 
 ''' <summary>
 ''' Host, user and password for the Nordbuch connection, bound to Setting.EinstellungLieferant, plus
@@ -72,7 +72,7 @@ Inherits VorgabeViewControl
         If Not (
             Not UtilString.IsStringLeer(txtNordbuchHost.Text) AndAlso Not UtilString.IsStringLeer(txtNordbuchUser.Text)) _
             OrElse UtilString.IsStringLeer(pswtxt.Text) Then
-            BelletraWpfMsgBox.ShowOK(
+            EvrovanWpfMsgBox.ShowOK(
                 $"Es wurden nicht alle notwendigen FTP Stammdaten eingetragen.{vbNewLine}Verbindungstest wird abgebrochen.")
             Exit Sub
         End If
@@ -85,9 +85,9 @@ Inherits VorgabeViewControl
         FTPNord.SetPassword(pswtxt.Text)
 
         If FTPNord.simpleConnectionTest Then
-            BelletraWpfMsgBox.ShowOK("Verbindungstest bei Nordbuch erfolgreich abgeschlossen")
+            EvrovanWpfMsgBox.ShowOK("Verbindungstest bei Nordbuch erfolgreich abgeschlossen")
         Else
-            BelletraWpfMsgBox.ShowOK("Verbindungstest bei Nordbuch fehlgeschlagen")
+            EvrovanWpfMsgBox.ShowOK("Verbindungstest bei Nordbuch fehlgeschlagen")
         End If
     End Sub
 End Class

@@ -1,6 +1,6 @@
 Imports System.Windows
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.WPF
 Imports Belletra.Basis.Variables
 Imports Belletra.Programmeinstellungen.Schnittstellen
 

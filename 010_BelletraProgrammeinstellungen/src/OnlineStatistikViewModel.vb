@@ -1,5 +1,5 @@
 Imports System.Windows
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports Belletra.Basis.Variables
 
 Public Class OnlineStatistikViewModel
@@ -46,13 +46,13 @@ Public Class OnlineStatistikViewModel
             ' never prompts.
             If Not Loading Then
                 If Value Then
-                    Dim x As BelletraWpfMsgBox.MsgBoxResult
-                    x = BelletraWpfMsgBox.Show("Form_Vorgabewerte_OnlineStatistik", "Daten aufbereiten",
+                    Dim x As EvrovanWpfMsgBox.MsgBoxResult
+                    x = EvrovanWpfMsgBox.Show("Form_Vorgabewerte_OnlineStatistik", "Daten aufbereiten",
                                               "Möchten Sie die Daten jetzt aufbereiten lassen. " &
                                               "Dieser Vorgang kann bis zu 45 Minuten dauern",
                                              "Daten aufbereiten", "Datei aufbauen", "Nicht aufbauen")
-                    If x = BelletraWpfMsgBox.MsgBoxResult.Yes Then
-                        Dim AccessAufruf = New BelletraWpfAccessAufruf
+                    If x = EvrovanWpfMsgBox.MsgBoxResult.Yes Then
+                        Dim AccessAufruf = New EvrovanWpfAccessAufruf
                         ' Runs synchronously. The prompt warns that this can take up to 45
                         ' minutes.
                         AccessAufruf.RunFunctionWithArgs("LiveDatenErzeugen", "╚", "╚", "╚", "╚", "╚",
@@ -61,7 +61,7 @@ Public Class OnlineStatistikViewModel
                                                          "╚", "╚", "╚", "╚", "╚",
                                                          "╚", "╚", "╚", "╚", "╚",
                                                          "╚", "╚", "╚", "╚", "╚")
-                        BelletraWpfMsgBox.Show("Form_Vorgabewerte_OnlineStatistik",
+                        EvrovanWpfMsgBox.Show("Form_Vorgabewerte_OnlineStatistik",
                                               "Fertig", "Die Daten wurden erzeugt", "Fertig", "OK")
                         ' Brings the main window back to the front after the long preparation run.
                         ObjectHandler.Hauptfenster.Activate()

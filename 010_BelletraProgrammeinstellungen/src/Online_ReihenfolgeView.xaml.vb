@@ -1,6 +1,6 @@
 Imports System.Windows
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
 Imports Belletra.Programmeinstellungen.Schnittstellen
 Public Class Online_ReihenfolgeView
     Inherits VorgabeViewControl

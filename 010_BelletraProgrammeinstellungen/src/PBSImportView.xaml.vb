@@ -1,7 +1,7 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
 Imports Belletra.Basis.Datenbank.Libras
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 Public Class PBSImportView

@@ -1,6 +1,6 @@
 Imports System.Windows
 Imports Belletra.Programmeinstellungen.Schnittstellen
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 Public Class PBSView
     Inherits VorgabeViewControl

@@ -1,10 +1,10 @@
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports System.ComponentModel
 Imports System.Windows
 Imports System.Windows.Input
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Vorgaben
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Vorgaben
 
 ''' <summary>
 ''' Settings view for the PBS Deutschland order interface. Its Loaded handler ends the loading phase
@@ -117,7 +117,7 @@ Public Class PbsDeutschlandViewModel
                     SQLConnect.RunSql("UPDATE VorgabewerteBestellExport SET FormatAktiv=-1 where ZielFormat='PBSDeutsch'")
                     ' Only activation sets this default. Deactivation leaves it as it is.
                     VorgabeBool.SaveVorgabewert("PBSDeutschland_Import_VeBuchenImmerAufEinzelstück", True)
-                    BelletraWpfMsgBox.ShowOK("ACHTUNG: Durch Aktivierung der PBS Deutschland Bestellschnittstelle werden alle von PBS Deutschland importierten Verpackungseinheiten IMMER auf das Einzelstück gebucht.")
+                    EvrovanWpfMsgBox.ShowOK("ACHTUNG: Durch Aktivierung der PBS Deutschland Bestellschnittstelle werden alle von PBS Deutschland importierten Verpackungseinheiten IMMER auf das Einzelstück gebucht.")
                 Else
                     SQLConnect.RunSql("UPDATE Adressen SET Kunde_Deaktiv = -1 WHERE BarsortimentProfil = 11 AND Gruppe=3")
                     SQLConnect.RunSql("UPDATE VorgabewerteBestellExport SET FormatAktiv=0 where ZielFormat='PBSDeutsch'")
@@ -139,7 +139,7 @@ Public Class PbsDeutschlandViewModel
 
         ' Hostname, login and password must all be non-empty, or no connection is attempted.
         If Not FtpStammdatenEingetragen Then
-            BelletraWpfMsgBox.ShowOK("Es wurden nicht alle notwendigen FTP Stammdaten eingetragen." & vbCrLf & "Verbindungstest wird abgebrochen.")
+            EvrovanWpfMsgBox.ShowOK("Es wurden nicht alle notwendigen FTP Stammdaten eingetragen." & vbCrLf & "Verbindungstest wird abgebrochen.")
             Exit Sub
         End If
         Dim objLibrasFtp As New LibrasFTPDLL.LibrasFTPDLL
@@ -148,9 +148,9 @@ Public Class PbsDeutschlandViewModel
         objLibrasFtp.SetPassword(Me.Passwort)
 
         If objLibrasFtp.simpleConnectionTest = True Then
-            BelletraWpfMsgBox.ShowOK($"Verbindungstest bei {parameter} erfolgreich abgeschlossen")
+            EvrovanWpfMsgBox.ShowOK($"Verbindungstest bei {parameter} erfolgreich abgeschlossen")
         Else
-            BelletraWpfMsgBox.ShowOK($"Verbindungstest bei {parameter} fehlgeschlagen")
+            EvrovanWpfMsgBox.ShowOK($"Verbindungstest bei {parameter} fehlgeschlagen")
         End If
 
     End Sub

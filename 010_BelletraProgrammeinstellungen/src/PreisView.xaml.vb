@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 Imports System.Windows.Controls
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 ''' <summary>

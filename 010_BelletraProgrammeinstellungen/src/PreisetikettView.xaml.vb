@@ -1,12 +1,12 @@
-Imports Belletra.Basis.App
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.App
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datenbank
 Imports Belletra.Basis.tblAuftrag_Formular_Neu
 Imports Belletra.Basis.tblAuftrag_Formular_NeuTableAdapters
 Imports Belletra.Basis.tblPreise
 Imports Belletra.Basis.tblPreiseTableAdapters
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 ''' <summary>

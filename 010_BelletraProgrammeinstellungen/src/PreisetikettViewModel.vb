@@ -1,10 +1,10 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.App
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis
+Imports Quatero.Basis.App
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.Datentypen
 Imports Belletra.Basis.tblAuftrag_Formular_Neu
 Imports Belletra.Basis.tblAuftrag_Formular_NeuTableAdapters
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 ''' <summary>
 ''' Supplies the price-label templates and the currency rates as bindable lists, both read from the

@@ -1,5 +1,5 @@
 Imports Belletra.Programmeinstellungen.Schnittstellen
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 Public Class ProgrammdesignAccessView
     Inherits VorgabeViewControl

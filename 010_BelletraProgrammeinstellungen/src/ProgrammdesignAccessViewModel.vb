@@ -1,12 +1,12 @@
 Imports System.Windows.Input
 Imports System.Windows.Media
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Forms
 Imports Belletra.Basis.tblVorgabe_Design
 Imports Belletra.Basis.tblVorgabe_DesignTableAdapters
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 #Region "Vorgabewerte Design Namespace"
 Public Class ProgrammdesignAccessViewModel
@@ -22,7 +22,7 @@ Public Class ProgrammdesignAccessViewModel
     ''' List of templates shown on the screen, one entry per database row.
     ''' </summary>
     Public Class DesignvorlageCollection
-        Inherits BelletraUIModelBaseObservableCollection(Of DesignVorlageObjekt)
+        Inherits EvrovanUIModelBaseObservableCollection(Of DesignVorlageObjekt)
 
         ''' <summary>
         ''' Returns the highest ID plus one as a String; Nothing entries are skipped and an empty
@@ -49,7 +49,7 @@ Public Class ProgrammdesignAccessViewModel
     ''' selection.
     ''' </summary>
     Public Class DesignVorlageObjekt
-        Inherits BelletraUIModelBase
+        Inherits EvrovanUIModelBase
 
         Property ID As Integer
         Property Name As String
@@ -69,7 +69,7 @@ Public Class ProgrammdesignAccessViewModel
         For Each rowItem As Vorgabe_DesignRow In dtVorgabeDesignTable.Rows
             Dim designItem As New DesignVorlageObjekt
             With designItem
-                .BelletraUIModelList = DesignvorlageListLocal
+                .EvrovanUIModelList = DesignvorlageListLocal
                 .ID = rowItem.ID
                 .Name = rowItem.Name
             End With
@@ -80,7 +80,7 @@ Public Class ProgrammdesignAccessViewModel
         ' Any change reported by the collection writes the new value into the Name column of the
         ' selected template; exceptions are discarded, so a failed write leaves the row unchanged
         ' without notice.
-        AddHandler DesignvorlageListLocal.ItemChanged, Sub(itemChanged As DesignVorlageObjekt, keys As BelletraUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
+        AddHandler DesignvorlageListLocal.ItemChanged, Sub(itemChanged As DesignVorlageObjekt, keys As EvrovanUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
                                                            Try
 
                                                                MsgBox("Das wars")
@@ -449,7 +449,7 @@ Public Class ProgrammdesignAccessViewModel
 
         ' GetNewID is called twice before the item is added, so both calls return the same number,
         ' e.g. IDs 1, 2, 5 give ID 6 and the name "Designvorlage6".
-        Dim newItem As New DesignVorlageObjekt With {.BelletraUIModelList = DesignvorlageList, .ID = DesignvorlageList.GetNewID, .Name = "Designvorlage" & DesignvorlageList.GetNewID}
+        Dim newItem As New DesignVorlageObjekt With {.EvrovanUIModelList = DesignvorlageList, .ID = DesignvorlageList.GetNewID, .Name = "Designvorlage" & DesignvorlageList.GetNewID}
         DesignvorlageList.Add(newItem)
 
         ' Selecting the new item runs LoadVorgabeDesign with an ID that is not yet in the
@@ -512,8 +512,8 @@ Public Class ProgrammdesignAccessViewModel
 
 
     Private Sub CmdDesignLöschen_CanExecute()
-        If BelletraMsgBox.Show("Soll die Vorlage '" & SelectedDesignVorlage.Name & "' gelöscht werden?",
-                    BelletraMsgBoxStyle.JaZweiNein, "Löschen", "Nicht löschen", "ProgEinstellungen", "VorlageLöschen", "Vorlage löschen Frage") = BelletraMsgBoxResult.Ja Then
+        If EvrovanMsgBox.Show("Soll die Vorlage '" & SelectedDesignVorlage.Name & "' gelöscht werden?",
+                    EvrovanMsgBoxStyle.JaZweiNein, "Löschen", "Nicht löschen", "ProgEinstellungen", "VorlageLöschen", "Vorlage löschen Frage") = EvrovanMsgBoxResult.EvrovanYes Then
 
             ' Looks only in the table loaded for the selected template, which holds that
             ' template's row alone.

@@ -1,6 +1,6 @@
 Imports Belletra.Programmeinstellungen.Schnittstellen
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
 Public Class ProgrammdesignNetView
     Inherits VorgabeViewControl
 
@@ -22,9 +22,9 @@ Public Class ProgrammdesignNetView
             Col = Drawing.ColorTranslator.FromWin32(UtilInt.NZ(Vorgaben.VorgabeDefinition.GetDefinition("FormularFarbeBis", Vorgaben.VorgabeType.ColorEdit, Nothing).VorgabeDefaultValue))
             Me.colPickFarbverlaufBisFarbe.SelectedColor = Windows.Media.Color.FromArgb(Col.A, Col.R, Col.G, Col.B)
 
-            Me.radGrpHintergrundFarbverlauf.BelletraSelectedRadioButtonsValue = "0"
-            Me.radGrpSchriftgröße.BelletraSelectedRadioButtonsValue = "0"
-            Me.radGrpSchriftstyle.BelletraSelectedRadioButtonsValue = "0"
+            Me.radGrpHintergrundFarbverlauf.EvrovanSelectedRadioButtonsValue = "0"
+            Me.radGrpSchriftgröße.EvrovanSelectedRadioButtonsValue = "0"
+            Me.radGrpSchriftstyle.EvrovanSelectedRadioButtonsValue = "0"
         End Sub
 
     End Class

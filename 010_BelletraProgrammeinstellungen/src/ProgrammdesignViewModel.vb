@@ -1,4 +1,4 @@
-Imports Belletra.Basis
+Imports Quatero.Basis
 Imports Belletra.Basis.tblVorgabeTableAdapters
 Imports System.ComponentModel
 Imports System.Windows.Data

@@ -2,9 +2,9 @@ Imports System.Data.SqlClient
 Imports System.Windows
 Imports System.Windows.Controls
 Imports System.Windows.Media
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 
@@ -21,10 +21,10 @@ Public Class ProgrammdesignNetViewModel
         ' These assignments go through the setters, so each loaded value is also written back
         ' to the registry, because an opaque colour always differs from the fields'
         ' transparent default.
-        Me.Formularfarbe = ConvertWin32ColorValue(Belletra.Basis.Registry.RegistryInt.GetSetting(Registry.RegistrySection.Formen, "FormularFarbe", 16777215))
-        Me.FormularFarbeVon = ConvertWin32ColorValue(Belletra.Basis.Registry.RegistryInt.GetSetting(Registry.RegistrySection.Formen, "FormularFarbeVon", 15329769))
-        Me.FormularFarbeBis = ConvertWin32ColorValue(Belletra.Basis.Registry.RegistryInt.GetSetting(Registry.RegistrySection.Formen, "FormularFarbeBis", 12632256))
-        Me.Formular_Schriftgroeße = Belletra.Basis.Registry.RegistryInt.GetSetting(Registry.RegistrySection.Formen, "Formular_Schriftgroeße", 0)
+        Me.Formularfarbe = ConvertWin32ColorValue(Quatero.Basis.Registry.RegistryInt.GetSetting(Registry.RegistrySection.Formen, "FormularFarbe", 16777215))
+        Me.FormularFarbeVon = ConvertWin32ColorValue(Quatero.Basis.Registry.RegistryInt.GetSetting(Registry.RegistrySection.Formen, "FormularFarbeVon", 15329769))
+        Me.FormularFarbeBis = ConvertWin32ColorValue(Quatero.Basis.Registry.RegistryInt.GetSetting(Registry.RegistrySection.Formen, "FormularFarbeBis", 12632256))
+        Me.Formular_Schriftgroeße = Quatero.Basis.Registry.RegistryInt.GetSetting(Registry.RegistrySection.Formen, "Formular_Schriftgroeße", 0)
     End Sub
 
     Private _Formularfarbe As System.Windows.Media.Color

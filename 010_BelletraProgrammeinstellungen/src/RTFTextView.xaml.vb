@@ -1,7 +1,7 @@
-Imports Belletra.Basis.WPF
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.WPF
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 Partial Public Class RTFTextView

@@ -1,8 +1,8 @@
-Imports Belletra.Basis.App
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.App
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 ''' <summary>

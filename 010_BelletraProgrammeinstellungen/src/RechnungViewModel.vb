@@ -3,12 +3,12 @@ Imports System.IO
 Imports System.Windows
 Imports System.Windows.Forms
 Imports System.Windows.Input
-Imports Belletra.Basis
-Imports Belletra.Basis.App
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.App
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 Public Class RechnungViewModel
@@ -89,7 +89,7 @@ Public Class RechnungViewModel
 
                 ' Only a warning: the path is stored even when the folder does not exist, and an
                 ' empty path also shows this message.
-                If Directory.Exists(value) = False Then BelletraWpfMsgBox.ShowOK("Der angebene Pfad existiert nicht. Bitte anlegen oder Pfad korrigieren.")
+                If Directory.Exists(value) = False Then EvrovanWpfMsgBox.ShowOK("Der angebene Pfad existiert nicht. Bitte anlegen oder Pfad korrigieren.")
 
                 SetAndNotify(_ZweitesPDFZiel, value, Function() ZweitesPDFZiel)
             End If

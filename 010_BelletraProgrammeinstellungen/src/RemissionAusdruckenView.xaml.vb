@@ -1,5 +1,5 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
 Public Class RemissionAusdruckenView
     Private objVorlage As SqlConnectResult
     Private objPlatzhalter As SqlConnectResult

@@ -1,8 +1,8 @@
 Imports System.Windows.Controls.Primitives
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
 Imports Belletra.Basis.Datenbank.Libras
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 Partial Public Class ReservierungBemerkungView

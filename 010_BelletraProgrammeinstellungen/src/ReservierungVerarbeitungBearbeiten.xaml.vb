@@ -1,13 +1,13 @@
 Imports System.Windows.Controls
 Imports System.Windows.Input
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Public Class ReservierungVerarbeitungBearbeiten
     Inherits Schnittstellen.VorgabeViewControl
 
 #Region " Variablen und Damit verbundene "
 
     'Verbindung zur Datenbank
-    Private objBemerkung As Basis.Datenbank.SqlConnectResult
+    Private objBemerkung As Quatero.Basis.Datenbank.SqlConnectResult
 
 #End Region
 
@@ -105,7 +105,7 @@ Public Class ReservierungVerarbeitungViewModel
 
             Dim RverarbeitungUIModel As New ReservierungVerarbeitungsUIModel
 
-            RverarbeitungUIModel.BelletraUIModelList = ReservierungVerarbeitungsListe
+            RverarbeitungUIModel.EvrovanUIModelList = ReservierungVerarbeitungsListe
             RverarbeitungUIModel.Text = r.Text
             RverarbeitungUIModel.ID = r.ID
             ReservierungVerarbeitungsListe.Add(RverarbeitungUIModel)
@@ -219,13 +219,13 @@ Public Class ReservierungVerarbeitungViewModel
     Public ReadOnly Property CmdRemoveAll As ICommand
         Get
             If _CmdRemoveAll Is Nothing Then
-                _CmdRemoveAll = New UiDelegateCommand(Sub(currentDataGrid As BelletraDataGrid)
-                                                          If Basis.Forms.BelletraMsgBox.Show("Sollen alle Verarbeitungshinweise in der Liste gelöscht werden?", Basis.Forms.BelletraMsgBoxStyle.ERJaNein, "Löschen", _
-                                                          "Nicht löschen", "ProgEinstellungen", "AlleHinweiseLöschen", "Hinweise löschen Frage") = Basis.Forms.BelletraMsgBoxResult.Ja Then
+                _CmdRemoveAll = New UiDelegateCommand(Sub(currentDataGrid As EvrovanDataGrid)
+                                                          If Quatero.Basis.Forms.EvrovanMsgBox.Show("Sollen alle Verarbeitungshinweise in der Liste gelöscht werden?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", _
+                                                          "Nicht löschen", "ProgEinstellungen", "AlleHinweiseLöschen", "Hinweise löschen Frage") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
                                                               ' Deletes straight in the database, bypassing the
                                                               ' DataTable. The reload then discards the old table,
                                                               ' including any edits or deletions not yet saved.
-                                                              Basis.Datenbank.SQLConnect.RunSql("DELETE From Adressen_Kundenreservierung_Verarbeitungshinweis", True, True, 30)
+                                                              Quatero.Basis.Datenbank.SQLConnect.RunSql("DELETE From Adressen_Kundenreservierung_Verarbeitungshinweis", True, True, 30)
 
                                                               Datenlesen()
 
@@ -247,7 +247,7 @@ Public Class ReservierungVerarbeitungViewModel
     Public ReadOnly Property CmdRemove As ICommand
         Get
             If _CmdRemove Is Nothing Then
-                _CmdRemove = New UiDelegateCommand(Sub(currentDataGrid As BelletraDataGrid)
+                _CmdRemove = New UiDelegateCommand(Sub(currentDataGrid As EvrovanDataGrid)
 
                                                        ' Removing needs a selection. Without one, only a
                                                        ' notice is shown.
@@ -256,8 +256,8 @@ Public Class ReservierungVerarbeitungViewModel
                                                            Exit Sub
                                                        End If
 
-                                                       If Basis.Forms.BelletraMsgBox.Show("Soll der Hinweis '" & Trim(Basis.Datentypen.UtilString.NZ(ListSelectedItem.Text)) & "' gelöscht werden?", Basis.Forms.BelletraMsgBoxStyle.ERJaNein, "Löschen", _
-                                                      "Nicht löschen", "ProgEinstellungen", "HinweisLöschen", "Hinweis löschen Frage") = Basis.Forms.BelletraMsgBoxResult.Ja Then
+                                                       If Quatero.Basis.Forms.EvrovanMsgBox.Show("Soll der Hinweis '" & Trim(Quatero.Basis.Datentypen.UtilString.NZ(ListSelectedItem.Text)) & "' gelöscht werden?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", _
+                                                      "Nicht löschen", "ProgEinstellungen", "HinweisLöschen", "Hinweis löschen Frage") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
                                                            ' Raises ItemDeleted, which only marks the row.
                                                            ' Nothing is deleted in the database until the
                                                            ' unload save.
@@ -339,7 +339,7 @@ End Class
 ''' Proxy Klasse für die UI - Liste der Verarbeitungshinweise für Kundenreservierungen
 ''' </summary>
 Public Class ReservierungVerarbeitungsUIModelCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of ReservierungVerarbeitungsUIModel)
+    Inherits EvrovanUIModelBaseObservableCollection(Of ReservierungVerarbeitungsUIModel)
 
 End Class
 
@@ -347,10 +347,10 @@ End Class
 ''' Proxy Klasse für die UI - ein Verarbeitungshinweis für Kundenreservierungen
 ''' </summary>
 Public Class ReservierungVerarbeitungsUIModel
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
     Private _Text As String
-    <BelletraUIModel(DataField:="Text", PrimaryKey:=False, UniqueField:=False, NullAllowed:=False, EmptyStringAllowed:=False)>
+    <EvrovanUIModel(DataField:="Text", PrimaryKey:=False, UniqueField:=False, NullAllowed:=False, EmptyStringAllowed:=False)>
     Public Property Text As String
         Get
             Return _Text
@@ -365,7 +365,7 @@ Public Class ReservierungVerarbeitungsUIModel
     ''' <summary>
     ''' This is the key that the ItemChanged handler reads as keys("ID").
     ''' </summary>
-    <BelletraUIModel(DataField:="ID", PrimaryKey:=True, UniqueField:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
+    <EvrovanUIModel(DataField:="ID", PrimaryKey:=True, UniqueField:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
     Public Property ID As Integer
         Get
             Return _ID

@@ -1,7 +1,7 @@
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 Public Class ScmImportViewModel
-    Inherits Belletra.Basis.WPF.ViewModelNotifyPropertyChanged
+    Inherits Quatero.Basis.WPF.ViewModelNotifyPropertyChanged
 
     Sub New()
         Dim oLiefAuswahl As New clsLieferantenAuswahl

@@ -1,5 +1,5 @@
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.WPF
 
 ''' <summary>
 ''' Holds the account settings (user, password, account id) and raises change notification when
@@ -10,7 +10,7 @@ Public Class SelfServiceModel
     ''' <summary>
     ''' Shared, so every instance of this model uses the same connector.
     ''' </summary>
-    Public Shared Property SqlConnector As New Basis.Datenbank.SQLConnector
+    Public Shared Property SqlConnector As New Quatero.Basis.Datenbank.SQLConnector
 
 
     'Globale Accounts-Einstellungen

@@ -23,9 +23,9 @@ Public Class SelfServiceZugang
         'Überprüfen ob der Zugang zur Self-Service Kasse funktioniert
         Dim ZugangErfolgreich As Boolean = KoronaApiClient.TestZugang()
         If ZugangErfolgreich Then
-            Belletra.Basis.WPF.BelletraWpfMsgBox.ShowSimple("Zugang erfolgreich durchgefürt", "Zugang zur Self-Service Kasse testen", "OK")
+            Quatero.Basis.WPF.EvrovanWpfMsgBox.ShowSimple("Zugang erfolgreich durchgefürt", "Zugang zur Self-Service Kasse testen", "OK")
         Else
-            Belletra.Basis.WPF.BelletraWpfMsgBox.ShowSimple("Zugang NICHT erfolgreich durchgefürt", "Zugang zur Self-Service Kasse testen", "Zugangsdaten anpassen")
+            Quatero.Basis.WPF.EvrovanWpfMsgBox.ShowSimple("Zugang NICHT erfolgreich durchgefürt", "Zugang zur Self-Service Kasse testen", "Zugangsdaten anpassen")
         End If
     End Sub
 End Class

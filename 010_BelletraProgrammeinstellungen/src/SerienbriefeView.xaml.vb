@@ -1,4 +1,4 @@
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.Datenbank
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 Public Class SerienbriefeView

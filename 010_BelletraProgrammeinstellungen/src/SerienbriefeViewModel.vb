@@ -1,11 +1,11 @@
 Imports System.Collections.ObjectModel
 Imports System.Windows.Input
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
-Imports BelleTra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.WPF
 Imports Belletra.Basis.tblAdressenSerienbriefeTableAdapters
 Imports Belletra.Basis.tblAdressenSerienbriefe
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Forms
 Imports System.Windows.Controls
 
 ''' <summary>
@@ -17,7 +17,7 @@ Public Class SerienbriefeViewModel
     Inherits ViewModelNotifyPropertyChanged
 
     Public Class SerienbriefeUIModelCollection
-        Inherits BelletraUIModelBaseObservableCollection(Of SerienbriefeUIModel)
+        Inherits EvrovanUIModelBaseObservableCollection(Of SerienbriefeUIModel)
 
         ''' <summary>
         ''' Returns one more than the highest SerienbriefID in the list, or 1 when the list is
@@ -54,7 +54,7 @@ Public Class SerienbriefeViewModel
 
         For Each DataRow As AdressenSerienbriefeRow In dtSerienbriefeTable.Rows
             Dim UiModel As New SerienbriefeUIModel
-            UiModel.BelletraUIModelList = m_SerienbriefeList
+            UiModel.EvrovanUIModelList = m_SerienbriefeList
             UiModel.Bezeichnung = DataRow.Bezeichnung
             UiModel.WordVorlage = DataRow.WordVorlage
             UiModel.SerienbriefID = DataRow.SerienbriefID
@@ -90,7 +90,7 @@ Public Class SerienbriefeViewModel
                                                        End If
                                                    End Sub
 
-        AddHandler m_SerienbriefeList.ItemChanged, Sub(itemChanged As SerienbriefeUIModel, keys As BelletraUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
+        AddHandler m_SerienbriefeList.ItemChanged, Sub(itemChanged As SerienbriefeUIModel, keys As EvrovanUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
                                                        Try
                                                            ' dataField must be a column name of the table. If
                                                            ' no row has the key, or the value does not fit the
@@ -184,14 +184,14 @@ Public Class SerienbriefeViewModel
     ''' Asks for confirmation before removing. Removing from the list raises ItemDeleted, which
     ''' handles the table row.
     ''' </summary>
-    Private Sub cmdRemove_Executed(Optional currentDataGrid As BelletraDataGrid = Nothing)
+    Private Sub cmdRemove_Executed(Optional currentDataGrid As EvrovanDataGrid = Nothing)
         If Me.ListSelectedItem Is Nothing Then
             MsgBox("Sie müssen ein Serienbrief auswählen!", MsgBoxStyle.Information, "Belletra Programmeinstellungen - Hinweis")
             Return
         End If
 
-        Dim AnredeLöschen As BelletraMsgBoxResult = BelletraMsgBox.Show("Soll der Serienbrief wirklich gelöscht werden?", BelletraMsgBoxStyle.IconQuestion + BelletraMsgBoxStyle.ButtonYesNo, "Löschen", "Nicht löschen", "ProgEinstellungen", "AnredeLöschen", "Anrede löschen Frage")
-        If AnredeLöschen = BelletraMsgBoxResult.Yes Then
+        Dim AnredeLöschen As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Soll der Serienbrief wirklich gelöscht werden?", EvrovanMsgBoxStyle.PictureInformation + EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Nicht löschen", "ProgEinstellungen", "AnredeLöschen", "Anrede löschen Frage")
+        If AnredeLöschen = EvrovanMsgBoxResult.EvrovanYes Then
             Me.SerienbriefeList.Remove(Me.ListSelectedItem)
             If Not currentDataGrid Is Nothing Then
                 currentDataGrid.CommitAndRefresh()
@@ -206,10 +206,10 @@ End Class
 ''' SerienbriefID is the unique primary key used to find rows.
 ''' </summary>
 Public Class SerienbriefeUIModel
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
     Private _Bezeichnung As String
-    <BelletraUIModel(DataField:="Bezeichnung", EmptyStringAllowed:=True, MaxStringLength:=30)>
+    <EvrovanUIModel(DataField:="Bezeichnung", EmptyStringAllowed:=True, MaxStringLength:=30)>
     Public Property Bezeichnung As String
         Get
             Return Me._Bezeichnung
@@ -221,7 +221,7 @@ Public Class SerienbriefeUIModel
     End Property
 
     Private _WordVorlage As String
-    <BelletraUIModel(DataField:="WordVorlage", EmptyStringAllowed:=True, MaxStringLength:=80)>
+    <EvrovanUIModel(DataField:="WordVorlage", EmptyStringAllowed:=True, MaxStringLength:=80)>
     Public Property WordVorlage As String
         Get
             Return Me._WordVorlage
@@ -233,7 +233,7 @@ Public Class SerienbriefeUIModel
     End Property
 
     Private _SerienbriefID As Integer
-    <BelletraUIModel(DataField:="SerienbriefID", EmptyStringAllowed:=False, PrimaryKey:=True, UniqueField:=True)>
+    <EvrovanUIModel(DataField:="SerienbriefID", EmptyStringAllowed:=False, PrimaryKey:=True, UniqueField:=True)>
     Public Property SerienbriefID As Integer
         Get
             Return Me._SerienbriefID

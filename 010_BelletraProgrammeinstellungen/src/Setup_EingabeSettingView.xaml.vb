@@ -1,9 +1,9 @@
 Imports System.ComponentModel
 Imports System.Windows
 Imports LibrasFTPDLL
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 Public Class Setup_EingabeSettingView
 Inherits VorgabeViewControl
@@ -35,7 +35,7 @@ Inherits VorgabeViewControl
             Return
         End If
 
-        Dim ret = BelletraWpfMsgBox.Show($"ProgrammeinstellungenELSSettings", "manualIgnoreFilterOn", "Möchten Sie die manuellen Filter für den Barsortimentswareneingang wirklich aktivieren?",
+        Dim ret = EvrovanWpfMsgBox.Show($"ProgrammeinstellungenELSSettings", "manualIgnoreFilterOn", "Möchten Sie die manuellen Filter für den Barsortimentswareneingang wirklich aktivieren?",
                                         "Warnung: BWA-Satz-Filter aktivieren", "Ja, wirklich aktivieren", "Nein, besser nicht aktivieren.")
         ' Only an explicit Yes turns the filter on. Any other answer leaves the check box
         ' unchanged.

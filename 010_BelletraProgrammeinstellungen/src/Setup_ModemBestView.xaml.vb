@@ -1,8 +1,8 @@
 Imports System.Windows
 Imports System.Windows.Controls.Primitives
 Imports Belletra.Programmeinstellungen.Schnittstellen
-Imports Belletra.Basis.WPF
-Imports Belletra.Basis.Vorgaben
+Imports Quatero.Basis.WPF
+Imports Quatero.Basis.Vorgaben
 
 ''' <summary>
 ''' Settings page for one supplier of electronic ordering; the supplier is taken from the
@@ -113,7 +113,7 @@ Public Class Setup_ModemBestView
     Private Sub EtikettenDrucken_ChkBox_Checked(sender As Object, e As RoutedEventArgs)
         Dim DotNetDruckenAktiv As Boolean = VorgabeBool.GetVorgabewert("ELSVerarbeitung_DOTNETBuchenDrucken", False)
         If (DotNetDruckenAktiv = False) Then
-            Dim result As Integer = BelletraWpfMsgBox.Show("SetupModemBestView",
+            Dim result As Integer = EvrovanWpfMsgBox.Show("SetupModemBestView",
                                                           "CheckDotNetBuchungAktiv",
                                                           "Etikettendruck beim BS-Wareneingang funktioniert nur in Verbindung mit BuchungsmodulV2." + vbNewLine + "Möchten Sie dies jetzt aktivieren?",
                                                           "Etikettendruck aktivieren",
@@ -158,7 +158,7 @@ Public Class Setup_ModemBestView
             ' Choosing "no labels" never needs booking module V2, so it never prompts. The
             ' reset below sets that same option.
             If (ArcVm.EtikettenDruckOption_KeineEtiketten.Equals(ArcVm.SelectedEtikettenDruckOption) = False) Then
-                Dim result As Integer = BelletraWpfMsgBox.Show("SetupModemBestView",
+                Dim result As Integer = EvrovanWpfMsgBox.Show("SetupModemBestView",
                                                           "CheckDotNetBuchungAktiv",
                                                           "Etikettendruck beim BS-Wareneingang funktioniert nur in Verbindung mit BuchungsmodulV2." + vbNewLine + "Möchten Sie dies jetzt aktivieren?",
                                                           "Etikettendruck aktivieren",

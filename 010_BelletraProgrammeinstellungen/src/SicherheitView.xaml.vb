@@ -1,8 +1,8 @@
 Imports System.Windows
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Forms
 Imports Belletra.Programmeinstellungen.Schnittstellen
-Imports Belletra.Basis
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.WPF
 Imports Belletra.Kasse.Daten
 
 Public Class SicherheitView
@@ -39,7 +39,7 @@ Public Class SicherheitView
                     If chkZugriffRechtePrüfen.IsChecked <> True Then
                         ' Nix, alles OK
                     Else
-                        BelletraWpfMsgBox.Show("", "", "Sie haben die erweiterte Rechteverwaltung aktiviert. Die Passwortabfrage" & vbCrLf &
+                        EvrovanWpfMsgBox.Show("", "", "Sie haben die erweiterte Rechteverwaltung aktiviert. Die Passwortabfrage" & vbCrLf &
                                                       "für das Löschen von Gutscheinen und Anzahlungen ist dort bereits enthalten." & vbCrLf &
                                                       "Aktivierung wurde abgebrochen.", "Hinweis", "OK")
                         ' Setting it back inside the Checked handler raises Unchecked, not
@@ -49,8 +49,8 @@ Public Class SicherheitView
                     End If
                 Else
                     chkPasswortAbfragen.IsChecked = False
-                    BelletraMsgBox.Show("Passwort nicht korrekt, Aktion wird abgebrochen!",
-                                       BelletraMsgBoxStyle.OkOnly, "Hinweis")
+                    EvrovanMsgBox.Show("Passwort nicht korrekt, Aktion wird abgebrochen!",
+                                       EvrovanMsgBoxStyle.ButtonOKOnly, "Hinweis")
                 End If
             End If
         End If
@@ -67,15 +67,15 @@ Public Class SicherheitView
                     If chkZugriffRechtePrüfen.IsChecked <> True Then
                         ' Nix, alles OK
                     Else
-                        BelletraWpfMsgBox.Show("", "", "Sie haben die erweiterte Rechteverwaltung aktiviert. Die Passwortabfrage" & vbCrLf &
+                        EvrovanWpfMsgBox.Show("", "", "Sie haben die erweiterte Rechteverwaltung aktiviert. Die Passwortabfrage" & vbCrLf &
                                                       "für das Löschen von Gutscheinen und Anzahlungen ist dort bereits enthalten." & vbCrLf &
                                                       "Aktivierung wurde abgebrochen.", "Hinweis", "OK")
                         chkPasswortAbfragenGutscheinAbzahlung.IsChecked = False
                     End If
                 Else
                     chkPasswortAbfragenGutscheinAbzahlung.IsChecked = False
-                    BelletraMsgBox.Show("Passwort nicht korrekt, Aktion wird abgebrochen!",
-                                       BelletraMsgBoxStyle.OkOnly, "Hinweis")
+                    EvrovanMsgBox.Show("Passwort nicht korrekt, Aktion wird abgebrochen!",
+                                       EvrovanMsgBoxStyle.ButtonOKOnly, "Hinweis")
                 End If
 
             End If
@@ -97,16 +97,16 @@ Public Class SicherheitView
                     If prüfen = True And alteAbfrage = True Then
                         chkPasswortAbfragen.IsChecked = False
                         chkPasswortAbfragenGutscheinAbzahlung.IsChecked = False
-                        BelletraMsgBox.Show("Die Passwortabfrage für Statistiken und Auswertungen wurde deaktiviert, weil diese Funktionalität in der erweiterten Zugriffsrechteverwaltung enthalten ist.",
-                                           BelletraMsgBoxStyle.OkOnly)
+                        EvrovanMsgBox.Show("Die Passwortabfrage für Statistiken und Auswertungen wurde deaktiviert, weil diese Funktionalität in der erweiterten Zugriffsrechteverwaltung enthalten ist.",
+                                           EvrovanMsgBoxStyle.ButtonOKOnly)
                     End If
                 Else
                     ' Must be set before the revert, since the revert raises the Unchecked handler
                     ' synchronously.
                     BeimVerarbeiten = True
                     chkZugriffRechtePrüfen.IsChecked = False
-                    BelletraMsgBox.Show("Passwort nicht korrekt, Aktion wird abgebrochen!",
-                                       BelletraMsgBoxStyle.OkOnly, "Hinweis")
+                    EvrovanMsgBox.Show("Passwort nicht korrekt, Aktion wird abgebrochen!",
+                                       EvrovanMsgBoxStyle.ButtonOKOnly, "Hinweis")
                 End If
             End If
         Else
@@ -126,14 +126,14 @@ Public Class SicherheitView
                     If prüfen = True And alteAbfrage = True Then
                         chkPasswortAbfragen.IsChecked = False
                         chkPasswortAbfragenGutscheinAbzahlung.IsChecked = False
-                        BelletraMsgBox.Show("Die Passwortabfrage für Statistiken und Auswertungen wurde deaktiviert, weil diese Funktionalität in der erweiterten Zugriffsrechteverwaltung enthalten ist.",
-                                       BelletraMsgBoxStyle.OkOnly)
+                        EvrovanMsgBox.Show("Die Passwortabfrage für Statistiken und Auswertungen wurde deaktiviert, weil diese Funktionalität in der erweiterten Zugriffsrechteverwaltung enthalten ist.",
+                                       EvrovanMsgBoxStyle.ButtonOKOnly)
                     End If
                 Else
                     BeimVerarbeiten = True
                     chkZugriffRechtePrüfen.IsChecked = True
-                    BelletraMsgBox.Show("Passwort nicht korrekt, Aktion wird abgebrochen!",
-                                       BelletraMsgBoxStyle.OkOnly, "Hinweis")
+                    EvrovanMsgBox.Show("Passwort nicht korrekt, Aktion wird abgebrochen!",
+                                       EvrovanMsgBoxStyle.ButtonOKOnly, "Hinweis")
                 End If
             End If
         Else

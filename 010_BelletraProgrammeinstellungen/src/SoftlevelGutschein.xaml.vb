@@ -1,8 +1,8 @@
 Imports System.Windows.Controls
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 Imports BelleTra.Artikel.Allgemein
 
@@ -88,7 +88,7 @@ Public Class SoftlevelGutscheinView
     Private Sub chkSoftlevel_Checked(sender As Object, e As Windows.RoutedEventArgs)
         If Not BeimLaden Then
             If Me.chkSoftlevel.IsChecked Then
-                If BelletraWpfMsgBox.ShowSimple("Die benötigten Artikelinformationen werden jetzt angelegt", "Kunde und Artikel anlegen", "JA - anlegen", "NEIN - abbrechen") = Windows.Forms.DialogResult.Yes Then
+                If EvrovanWpfMsgBox.ShowSimple("Die benötigten Artikelinformationen werden jetzt angelegt", "Kunde und Artikel anlegen", "JA - anlegen", "NEIN - abbrechen") = Windows.Forms.DialogResult.Yes Then
                     If UtilInt.NumLeer(Me.tbxSoftlevel_Gutschhein_ArtikelIdent) Then
                         Call ArtikelAnlegen()
                     End If

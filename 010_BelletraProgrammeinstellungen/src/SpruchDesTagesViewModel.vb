@@ -1,6 +1,6 @@
 Imports System.ComponentModel
-Imports Belletra.Basis
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 Imports System.Windows.Controls
 Imports System.Xml.Linq
@@ -25,7 +25,7 @@ Public Class SpruchDesTagesViewModel
         Dim lSprüche As New SpruchDesTagesUIModelCollection
         For Each rowSpruch As Belletra.Basis.tbl_SpruchDesTages.SpruchDesTagesRow In dtTable.Rows
             Dim objModel As New SpruchDesTagesUIModel With {
-                .BelletraUIModelList = lSprüche,
+                .EvrovanUIModelList = lSprüche,
                 .Spruch = rowSpruch.Spruch,
                 .ID = rowSpruch.ID
             }
@@ -53,7 +53,7 @@ Public Class SpruchDesTagesViewModel
 
         ' The row is found by the key the model reports, and dataField must be a column name
         ' of the table (Spruch or ID).
-        AddHandler lSprüche.ItemChanged, Sub(itemChanged As SpruchDesTagesUIModel, keys As BelletraUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
+        AddHandler lSprüche.ItemChanged, Sub(itemChanged As SpruchDesTagesUIModel, keys As EvrovanUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
                                              Try
                                                  Dim drWarengruppe As Belletra.Basis.tbl_SpruchDesTages.SpruchDesTagesRow = dtTable.FindByID(CInt(keys("ID").PropertyValue))
                                                  drWarengruppe.BeginEdit()
@@ -137,12 +137,12 @@ Public Class SpruchDesTagesViewModel
     ''' Without a selection only a hint is shown. Otherwise the item is removed only after the
     ''' user confirms.
     ''' </summary>
-    Private Sub Loeschen(ByVal currentDataGrid As WPF.BelletraDataGrid)
+    Private Sub Loeschen(ByVal currentDataGrid As WPF.EvrovanDataGrid)
         If ListSelectedItem Is Nothing Then
             MsgBox("Sie müssen einen Spruch eintragen!", MsgBoxStyle.Information, "Belletra Programmeinstellungen - Hinweis")
             Return
         End If
-        If Forms.BelletraMsgBox.Show("Soll dieser Spruch wirklich gelöscht werden?", Forms.BelletraMsgBoxStyle.Frage, "Löschen", "Nicht löschen", "ProgEinstellungen", "SpruchDesTagesLöschen", "Spruch löschen Frage") = Forms.BelletraMsgBoxResult.Ja Then
+        If Forms.EvrovanMsgBox.Show("Soll dieser Spruch wirklich gelöscht werden?", Forms.EvrovanMsgBoxStyle.PictureInformation, "Löschen", "Nicht löschen", "ProgEinstellungen", "SpruchDesTagesLöschen", "Spruch löschen Frage") = Forms.EvrovanMsgBoxResult.EvrovanYes Then
             SpruchDesTagesListe.Remove(ListSelectedItem)
 
             If currentDataGrid IsNot Nothing Then Call currentDataGrid.CommitAndRefresh()
@@ -151,7 +151,7 @@ Public Class SpruchDesTagesViewModel
 End Class
 
 Public Class SpruchDesTagesUIModelCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of SpruchDesTagesUIModel)
+    Inherits EvrovanUIModelBaseObservableCollection(Of SpruchDesTagesUIModel)
 
     ''' <summary>
     ''' Example: IDs 1, 4 and 2 give 5, and an empty list gives 1. IDs freed by deleting are not
@@ -174,9 +174,9 @@ Public Class SpruchDesTagesUIModelCollection
 End Class
 
 Public Class SpruchDesTagesUIModel
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
-    <BelletraUIModel(Datafield:="Spruch")>
+    <EvrovanUIModel(Datafield:="Spruch")>
     Public Property Spruch As String
         Get
             Return _Spruch
@@ -191,7 +191,7 @@ Public Class SpruchDesTagesUIModel
     ''' <summary>
     ''' ID is the key that ItemChanged reads through keys("ID").
     ''' </summary>
-    <BelletraUIModel(Datafield:="ID", Primarykey:=True, UniqueField:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
+    <EvrovanUIModel(Datafield:="ID", Primarykey:=True, UniqueField:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
     Public Property ID As Integer
         Get
             Return _ID

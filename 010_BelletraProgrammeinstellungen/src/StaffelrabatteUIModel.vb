@@ -1,6 +1,6 @@
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Public Class StaffelrabatteUIModel
-	Inherits BelletraUIModelBase
+	Inherits EvrovanUIModelBase
 
 	Public Sub New()
 		MyBase.New()
@@ -8,7 +8,7 @@ Public Class StaffelrabatteUIModel
 
 
 	Private _ID As Integer
-	<BelletraUIModel(DataField:="ID", PrimaryKey:=True, NullAllowed:=False)>
+	<EvrovanUIModel(DataField:="ID", PrimaryKey:=True, NullAllowed:=False)>
 	Public Property ID As Integer
 		Get
 			Return _ID
@@ -24,7 +24,7 @@ Public Class StaffelrabatteUIModel
 	''' AbMenge is held as text, so unconverted values compare as strings and "10" sorts before "5".
 	''' </summary>
 	Private _AbMenge As String
-	<BelletraUIModel(DataField:="AbMenge", NullAllowed:=True)>
+	<EvrovanUIModel(DataField:="AbMenge", NullAllowed:=True)>
 	Public Property AbMenge As String
 		Get
 			Return _AbMenge
@@ -41,7 +41,7 @@ Public Class StaffelrabatteUIModel
 	''' cannot be told apart from 0.
 	''' </summary>
 	Private _Rabatt As Double
-	<BelletraUIModel(DataField:="Rabatt", NullAllowed:=True)>
+	<EvrovanUIModel(DataField:="Rabatt", NullAllowed:=True)>
 	Public Property Rabatt As Double
 		Get
 			Return _Rabatt
@@ -54,7 +54,7 @@ Public Class StaffelrabatteUIModel
 	End Property
 
 	Private _RundungAuf As Integer
-	<BelletraUIModel(DataField:="RundungAuf", NullAllowed:=True)>
+	<EvrovanUIModel(DataField:="RundungAuf", NullAllowed:=True)>
 	Public Property RundungAuf As Integer
 		Get
 			Return _RundungAuf

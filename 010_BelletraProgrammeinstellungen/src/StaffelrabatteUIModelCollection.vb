@@ -1,8 +1,8 @@
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.WPF
 
 Public Class StaffelrabatteUIModelCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of StaffelrabatteUIModel)
+    Inherits EvrovanUIModelBaseObservableCollection(Of StaffelrabatteUIModel)
 
     ''' <summary>
     ''' Returns the highest item ID plus one, skipping null items. An empty list gives 1; IDs 3 and

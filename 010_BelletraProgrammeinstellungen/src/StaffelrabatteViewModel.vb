@@ -1,9 +1,9 @@
 Imports System.Collections.ObjectModel
 Imports System.Windows.Controls
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 Imports Belletra.Basis.tblArtikel_Staffelrabatte_Global
 Imports Belletra.Basis.tblArtikel_Staffelrabatte_GlobalTableAdapters
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 ''' <summary>
 ''' Keeps the UI list and the global tier DataTable in step through collection events. The adapter
@@ -49,7 +49,7 @@ Public Class StaffelrabatteViewModel
 
         For Each row As Artikel_StaffelRabatte_GlobalRow In dtStaffelrabatteTable.Rows
             Dim UIItem As New StaffelrabatteUIModel
-            UIItem.BelletraUIModelList = Collection
+            UIItem.EvrovanUIModelList = Collection
             UIItem.AbMenge = row.AbMenge
             UIItem.Rabatt = row.Rabatt
             UIItem.RundungAuf = row.RundungAuf
@@ -97,7 +97,7 @@ Public Class StaffelrabatteViewModel
 
         ' dataField is used as the column name, so UI property names must equal the DataTable
         ' column names. The row is found by the "ID" key.
-        AddHandler Collection.ItemChanged, Sub(itemChanged As StaffelrabatteUIModel, keys As BelletraUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
+        AddHandler Collection.ItemChanged, Sub(itemChanged As StaffelrabatteUIModel, keys As EvrovanUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
                                                Try
                                                    'StaffelrabatteTabelle Werte setzen
                                                    Dim dr = dtStaffelrabatteTable.FindByID(CInt(keys("ID").PropertyValue))

@@ -2,7 +2,7 @@ Imports System.Windows
 Imports System.Windows.Controls
 
 Partial Public Class SuchenWindow
-    Inherits Basis.WPF.BelletraWindow
+    Inherits Quatero.Basis.WPF.EvrovanWindow
     Public Sub New()
         ' Opens the window without a search term.
         Me.New(Nothing)

@@ -2,8 +2,8 @@ Imports System.Collections.ObjectModel
 Imports System.ComponentModel
 Imports System.Runtime.CompilerServices
 Imports System.Windows
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.WPF
 
 Partial Public Class SuchenWindowModel
     Inherits ViewModelNotifyPropertyChanged
@@ -65,7 +65,7 @@ Partial Public Class SuchenWindowModel
                 _CmdSuchen = New UiDelegateCommand(Sub()
                                                        ' The busy state is set first so that it covers the
                                                        ' search.
-                                                       Basis.WPF.BelletraUIWaitService.SetBusyState()
+                                                       Quatero.Basis.WPF.EvrovanUIWaitService.SetBusyState()
                                                        Suchen()
                                                    End Sub)
 

@@ -1,5 +1,5 @@
 Imports System.Windows.Input
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 ''' <summary>
 ''' Lists the cash registers and adds or deletes them. The list is reloaded from the database after
@@ -72,7 +72,7 @@ Public Class TerminalViewModel
         ' cancels.
         objKassen.KassenNr = objKassen.Rows.Item(Kassen_AktiveZeile).KassenNr
 
-        Dim result As Integer = BelletraWpfMsgBox.Show("Kasse_Einstellungen", "Kasse löschen", "Möchten Sie die Kasse " &
+        Dim result As Integer = EvrovanWpfMsgBox.Show("Kasse_Einstellungen", "Kasse löschen", "Möchten Sie die Kasse " &
                               objKassen.Rows.Item(Kassen_AktiveZeile).KassenNr.ToString & " löschen", "Kasse löschen",
                               "Löschen", "Abbrechen")
 

@@ -1,4 +1,4 @@
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports System.Windows
 Imports System.CodeDom
 

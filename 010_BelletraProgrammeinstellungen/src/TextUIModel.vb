@@ -1,27 +1,27 @@
 Imports Belletra.Basis.Attributes
-Imports Belletra.Basis.WPF
-Imports Belletra.Basis.Datentypen.UtilString
+Imports Quatero.Basis.WPF
+Imports Quatero.Basis.Datentypen.UtilString
 
 ''' <summary>
 ''' One predefined text. Kürzel and Kennung together form the key, matching the Nummer and Kennung
 ''' columns. Kürzel holds at most 5 characters and Kurzbezeichnung at most 20.
 ''' </summary>
 Public Class TextUIModel
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
-    <BelletraUIModel(DataField:="Nummer", PrimaryKey:=True, UniqueField:=False, NullAllowed:=False, EmptyStringAllowed:=False, MaxStringLength:=5)>
+    <EvrovanUIModel(DataField:="Nummer", PrimaryKey:=True, UniqueField:=False, NullAllowed:=False, EmptyStringAllowed:=False, MaxStringLength:=5)>
     Public Property Kürzel As String
 
-    <BelletraUIModel(DataField:="Kennung", PrimaryKey:=True, UniqueField:=False, NullAllowed:=False, EmptyStringAllowed:=False)>
+    <EvrovanUIModel(DataField:="Kennung", PrimaryKey:=True, UniqueField:=False, NullAllowed:=False, EmptyStringAllowed:=False)>
     Public Property Kennung As Int16
 
-    <BelletraUIModel(DataField:="Bezeichnung", MaxStringLength:=20)>
+    <EvrovanUIModel(DataField:="Bezeichnung", MaxStringLength:=20)>
     Public Property Kurzbezeichnung As String
 
 
-    <BelletraUIModel()>
+    <EvrovanUIModel()>
     Public Property Text As String
 
-    <BelletraUIModel()>
+    <EvrovanUIModel()>
     Public Property Standard As Byte
 End Class

@@ -1,8 +1,8 @@
-Imports Belletra.Basis.WPF
-Imports Belletra.Basis.Datentypen.UtilString
+Imports Quatero.Basis.WPF
+Imports Quatero.Basis.Datentypen.UtilString
 
 Public Class TextUIModelCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of TextUIModel)
+    Inherits EvrovanUIModelBaseObservableCollection(Of TextUIModel)
 
     Public Property Kennung As Int16
 

@@ -47,7 +47,7 @@ Partial Public Class TextbausteineView
         ' Joining systypes on xtype alone matches nvarchar columns twice, once as sysname.
         ' Excluding sysname keeps one row per column, and colid keeps the table's column
         ' order.
-        Dim myResult As DataTable = Belletra.Basis.Datenbank.SQLConnect.GetData(" SELECT syscolumns.name As ColumnName " &
+        Dim myResult As DataTable = Quatero.Basis.Datenbank.SQLConnect.GetData(" SELECT syscolumns.name As ColumnName " &
     "  FROM sysobjects " &
     "  JOIN syscolumns ON sysobjects.id = syscolumns.id " &
     "  JOIN systypes ON syscolumns.xtype=systypes.xtype " &
@@ -63,7 +63,7 @@ Partial Public Class TextbausteineView
             dr1("Beschreibung") = row1("ColumnName")
             datatable2.Rows.Add(dr1)
         Next
-        Dim myForm As New Belletra.Basis.Forms.FormData(datatable2, False, "Platzhalter - Mit Doppelklick auswählen")
+        Dim myForm As New Quatero.Basis.Forms.FormData(datatable2, False, "Platzhalter - Mit Doppelklick auswählen")
         myForm.Height = 500
         myForm.Width = 650
         myForm.SelectDatenSatzMode = True

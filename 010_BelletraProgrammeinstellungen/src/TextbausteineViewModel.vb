@@ -3,14 +3,14 @@ Option Explicit On
 Option Strict On
 Option Infer Off
 
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports System.Windows
 Imports System.Windows.Controls
 Imports System.ComponentModel
 Imports System.Windows.Input
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis
+Imports Quatero.Basis.Forms
 
 
 Public Class TextbausteineViewModel
@@ -33,7 +33,7 @@ Public Class TextbausteineViewModel
         For Each row As tblTextbausteine.tblTextBausteineRow In _TexteTable.Rows
             Dim rowView As New TextbausteinUIModel With
             {
-                .BelletraUIModelList = texteList,
+                .EvrovanUIModelList = texteList,
                 .Nummer = row.Nummer,
                 .Kürzel = row.Kuerzel,
                 .Bezeichnung = row.Bezeichnung,
@@ -75,7 +75,7 @@ Public Class TextbausteineViewModel
                                                   dt.Delete()
                                               End If
                                           End Sub
-        AddHandler texteList.ItemChanged, Sub(ByVal itemChanged As TextbausteinUIModel, ByVal keys As BelletraUIModelBase.PrimaryKeyPropertyCollection, ByVal dataField As String, ByVal value As Object)
+        AddHandler texteList.ItemChanged, Sub(ByVal itemChanged As TextbausteinUIModel, ByVal keys As EvrovanUIModelBase.PrimaryKeyPropertyCollection, ByVal dataField As String, ByVal value As Object)
                                               Try
                                                   ' dtRow(dataField) indexes the column by name, so
                                                   ' dataField must be a column of tblTextBausteine
@@ -181,7 +181,7 @@ Public Class TextbausteineViewModel
                    Sub(ByVal A As Object)
                        Dim newTex As New TextbausteinUIModel With
                        {
-                           .BelletraUIModelList = TexteList,
+                           .EvrovanUIModelList = TexteList,
                            .Kürzel = TexteList.GetNewKürzel,
                            .Bezeichnung = "",
                            .Text = ""
@@ -207,16 +207,16 @@ Public Class TextbausteineViewModel
                     Sub(ByVal A As Object)
                         ' CType turns Nothing into Nothing, which skips the refresh. Any argument
                         ' that is not a BelletraDataGrid throws InvalidCastException.
-                        Dim currentDataGrid As BelletraDataGrid = CType(A, BelletraDataGrid)
+                        Dim currentDataGrid As EvrovanDataGrid = CType(A, EvrovanDataGrid)
                         If (TexteSelectedItem Is Nothing) Then
                             MsgBox("Sie müssen einen Datensatz auswählen!", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "Belletra Programmeinstellungen - Hinweis")
                             Exit Sub
                         End If
 
-                        Dim result As BelletraMsgBoxResult = BelletraMsgBox.Show("Soll der Text '" & Trim(UtilString.NZ(Me.TexteSelectedItem.Kürzel)) & "-" & UtilString.NZ(Me.TexteSelectedItem.Bezeichnung) & "' gelöscht werden?",
-                                                            BelletraMsgBoxStyle.Question Or BelletraMsgBoxStyle.YesOnly Or BelletraMsgBoxStyle.NoDefaultOnly,
+                        Dim result As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Soll der Text '" & Trim(UtilString.NZ(Me.TexteSelectedItem.Kürzel)) & "-" & UtilString.NZ(Me.TexteSelectedItem.Bezeichnung) & "' gelöscht werden?",
+                                                            EvrovanMsgBoxStyle.PictureInformation Or EvrovanMsgBoxStyle.ButtonOKOnly Or EvrovanMsgBoxStyle.NoDefaultOnly,
                                                             "Löschen", "Nicht löschen", "ProgEinstellungen", "TextLöschen", "Text löschen Frage")
-                        If (result = BelletraMsgBoxResult.Yes) Then
+                        If (result = EvrovanMsgBoxResult.EvrovanYes) Then
                             ' Nothing is written to the database here. The deletion reaches the
                             ' database only on the next save.
                             TexteList.Remove(TexteSelectedItem)
@@ -238,24 +238,24 @@ End Class
 ''' 30 characters. Nummer is the unique primary key.
 ''' </summary>
 Public Class TextbausteinUIModel
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
-    <BelletraUIModel(DataField:="Nummer", PrimaryKey:=True, UniqueField:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
+    <EvrovanUIModel(DataField:="Nummer", PrimaryKey:=True, UniqueField:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
     Public Property Nummer() As Integer
 
-    <BelletraUIModel(DataField:="Kuerzel", NullAllowed:=False, EmptyStringAllowed:=False, MaxStringLength:=4)>
+    <EvrovanUIModel(DataField:="Kuerzel", NullAllowed:=False, EmptyStringAllowed:=False, MaxStringLength:=4)>
     Public Property Kürzel() As String
 
-    <BelletraUIModel(DataField:="Bezeichnung", MaxStringLength:=30, NullAllowed:=True, EmptyStringAllowed:=True)>
+    <EvrovanUIModel(DataField:="Bezeichnung", MaxStringLength:=30, NullAllowed:=True, EmptyStringAllowed:=True)>
     Public Property Bezeichnung() As String
 
-    <BelletraUIModel()>
+    <EvrovanUIModel()>
     Public Property Text() As String
 
 End Class
 
 Public Class TextbausteinUIModelCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of TextbausteinUIModel)
+    Inherits EvrovanUIModelBaseObservableCollection(Of TextbausteinUIModel)
 
 
     Public Property Kennung() As Byte

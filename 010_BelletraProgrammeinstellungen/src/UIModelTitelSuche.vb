@@ -1,25 +1,25 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.WPF
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis
+Imports Quatero.Basis.WPF
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Datentypen
 Public Class TitelSucheCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of TitelSucheObjekt)
+    Inherits EvrovanUIModelBaseObservableCollection(Of TitelSucheObjekt)
 End Class
 
 Public Class DatenbankCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of DatenbankObjekt)
+    Inherits EvrovanUIModelBaseObservableCollection(Of DatenbankObjekt)
 End Class
 
 Public Class CoversAbrufenCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of CoversAbrufenObjekt)
+    Inherits EvrovanUIModelBaseObservableCollection(Of CoversAbrufenObjekt)
 End Class
 
 Public Class BiblioTypCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of BiblioTypObjekt)
+    Inherits EvrovanUIModelBaseObservableCollection(Of BiblioTypObjekt)
 End Class
 
 Public Class ExterneBiblioCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of Artikel_Externe_BiblioUIModel)
+    Inherits EvrovanUIModelBaseObservableCollection(Of Artikel_Externe_BiblioUIModel)
 
 
     ''' <summary>
@@ -55,7 +55,7 @@ Public Class ExterneBiblioCollection
 End Class
 
 Public Class DatenbankObjekt
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
     Public Property Bezeichnung As String
 
@@ -63,14 +63,14 @@ Public Class DatenbankObjekt
 End Class
 
 Public Class CoversAbrufenObjekt
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
     Public Property Bezeichnung As String
 
 End Class
 
 Public Class BiblioTypObjekt
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
     Public Property ID As Integer
 
@@ -80,13 +80,13 @@ Public Class BiblioTypObjekt
 End Class
 
 Public Class Artikel_Externe_BiblioUIModel
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
     Private _ProgID As String
     ''' <summary>
     ''' ProgID, BiblioTyp and BiblioSortID together form the primary key. SortID is not part of it.
     ''' </summary>
-    <BelletraUIModelAttribute(DataField:="ProgID", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False, MaxStringLength:=50)>
+    <EvrovanUIModelAttribute(DataField:="ProgID", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False, MaxStringLength:=50)>
     Public Property ProgID As String
         Get
             Return _ProgID
@@ -100,7 +100,7 @@ Public Class Artikel_Externe_BiblioUIModel
     End Property
 
     Private _BiblioTyp As Integer
-    <BelletraUIModelAttribute(DataField:="BiblioTyp", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False, UniqueField:=False)>
+    <EvrovanUIModelAttribute(DataField:="BiblioTyp", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False, UniqueField:=False)>
     Public Property BiblioTyp As Integer
         Get
             Return _BiblioTyp
@@ -113,7 +113,7 @@ Public Class Artikel_Externe_BiblioUIModel
     End Property
 
     Private _BiblioSortID As Integer
-    <BelletraUIModelAttribute(DataField:="BiblioSortID", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
+    <EvrovanUIModelAttribute(DataField:="BiblioSortID", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
     Public Property BiblioSortID As Integer
         Get
             Return _BiblioSortID
@@ -129,7 +129,7 @@ Public Class Artikel_Externe_BiblioUIModel
     ''' <summary>
     ''' SortID is the second field GetNewSortID can number, with dataField 1.
     ''' </summary>
-    <BelletraUIModelAttribute(DataField:="SortID", NullAllowed:=False, EmptyStringAllowed:=False)>
+    <EvrovanUIModelAttribute(DataField:="SortID", NullAllowed:=False, EmptyStringAllowed:=False)>
     Public Property SortID As Integer
         Get
             Return _SortID

@@ -1,5 +1,5 @@
 Imports System.Windows
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.Datenbank
 
 Public Class UmrechnungskurseView
     Inherits Schnittstellen.VorgabeViewControl

@@ -1,10 +1,10 @@
 Imports System.Windows
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Registry
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Registry
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.WPF
 ''' <summary>
 ''' Moves stored share paths from the old server to the new one, in the database and in local
 ''' registry settings. Also writes default settings for this workstation and refreshes shortcut
@@ -28,10 +28,10 @@ Public Class UmstellungstoolsViewModel
     Private Sub LoadUmstellungspfade()
         Try
 
-            If Belletra.Basis.Datenbank.SQLConnect.IsServer() Then
+            If Quatero.Basis.Datenbank.SQLConnect.IsServer() Then
                 NeuerServerPfad = String.Format("\\{0}\LiBraSDaten", Environment.MachineName)
             Else
-                NeuerServerPfad = Belletra.Basis.App.ProgPfad.DatenPfad
+                NeuerServerPfad = Quatero.Basis.App.ProgPfad.DatenPfad
             End If
 
             Dim Art_ELS_VerzeichnisseTableAdapter As New Belletra.Basis.tblArtikel_ELS_VerzeichnisseTableAdapters.Artikel_ELS_VerzeichnisseTableAdapter
@@ -50,13 +50,13 @@ Public Class UmstellungstoolsViewModel
 
             For Each Art_Els_Row As Basis.tblArtikel_ELS_Verzeichnisse.Artikel_ELS_VerzeichnisseRow In Art_Els_Dat
 
-                If Belletra.Basis.Datentypen.UtilString.NZ(Art_Els_Row.Pfad).StartsWith("\\") Then
+                If Quatero.Basis.Datentypen.UtilString.NZ(Art_Els_Row.Pfad).StartsWith("\\") Then
                     Try
 
                         ' Example: "\\SRV1\LiBraSDaten\ELS" gives InStr 8, prefix "\\SRV1\",
                         ' result "\\SRV1\librasdaten". A row without "LIBRASDATEN\" gives InStr 0,
                         ' so Substring throws and the next row is tried.
-                        AlterServerPfad = Belletra.Basis.Datentypen.UtilString.BackslashAnhängen(Art_Els_Row.Pfad.Substring(0, InStr(Art_Els_Row.Pfad.ToUpper, "LIBRASDATEN\") - 1)) & "librasdaten"
+                        AlterServerPfad = Quatero.Basis.Datentypen.UtilString.BackslashAnhängen(Art_Els_Row.Pfad.Substring(0, InStr(Art_Els_Row.Pfad.ToUpper, "LIBRASDATEN\") - 1)) & "librasdaten"
                         Return
                     Catch ex As Exception
 
@@ -76,7 +76,7 @@ Public Class UmstellungstoolsViewModel
             ' The target share must be reachable from here before anything is changed, since the
             ' change cannot be undone.
             If IO.Directory.Exists(NeuerServerPfad) Then
-                Select Case BelletraWpfMsgBox.Show("Umstellungstools", "Server umstellung", "Sollen alle Serverpfade jetzt umgestellt werden? Diese Vorgang kann nicht Rückgängig gemacht werden.", "Pfade umstellen", "Server-Pfade jetzt umstellen", "Umstellung abbrechen")
+                Select Case EvrovanWpfMsgBox.Show("Umstellungstools", "Server umstellung", "Sollen alle Serverpfade jetzt umgestellt werden? Diese Vorgang kann nicht Rückgängig gemacht werden.", "Pfade umstellen", "Server-Pfade jetzt umstellen", "Umstellung abbrechen")
                     Case MsgBoxResult.Yes
                         DoUmstellung()
 
@@ -84,7 +84,7 @@ Public Class UmstellungstoolsViewModel
 
                 End Select
             Else
-                BelletraWpfMsgBox.Show("Umstellungstools", "Server umstellung", "Ziel-Freigabe konnte nicht gefunden werden. Aktions wird abgebrochen", "Freigabe nicht gefunden", "OK")
+                EvrovanWpfMsgBox.Show("Umstellungstools", "Server umstellung", "Ziel-Freigabe konnte nicht gefunden werden. Aktions wird abgebrochen", "Freigabe nicht gefunden", "OK")
             End If
         End If
     End Sub
@@ -143,7 +143,7 @@ Public Class UmstellungstoolsViewModel
 
         RegistryBool.SaveSetting(Registry.RegistrySection.Vorgabewerte_Benutzer, "HierUmSätzeBerechnen", True)
 
-        BelletraWpfMsgBox.ShowOK(String.Format("Es wurden {0} Vorgabewerte auf {1} umgestellt.", i.ToString, NeuerServerPfad))
+        EvrovanWpfMsgBox.ShowOK(String.Format("Es wurden {0} Vorgabewerte auf {1} umgestellt.", i.ToString, NeuerServerPfad))
     End Sub
 
     ''' <summary>
@@ -175,7 +175,7 @@ Public Class UmstellungstoolsViewModel
     Private Sub WriteDefaultRegSettings()
         ' Only an explicit No stops here. Any other result continues and overwrites the settings
         ' below.
-        Select Case Belletra.Basis.WPF.BelletraWpfMsgBox.Show("Vorgaben_Umstellungstools", "IsKasse", "Sollen die lokalen Standardeinstellungen geschrieben werden?", "Kasse?", "Lokale Vorgaben schreiben", "abbrechen")
+        Select Case Quatero.Basis.WPF.EvrovanWpfMsgBox.Show("Vorgaben_Umstellungstools", "IsKasse", "Sollen die lokalen Standardeinstellungen geschrieben werden?", "Kasse?", "Lokale Vorgaben schreiben", "abbrechen")
             Case MsgBoxResult.No
                 Return
         End Select
@@ -190,7 +190,7 @@ Public Class UmstellungstoolsViewModel
         RegistryStr.SaveSetting(RegistrySection.Vorgabewerte_Benutzer, "eMail_FM", "$Daten$CFG\eMail_FM.CFG")
 
         ' Any answer other than Yes sets this machine up as a non-till workstation.
-        Select Case Belletra.Basis.WPF.BelletraWpfMsgBox.Show("Vorgaben_Umstellungstools", "IsKasse", "Wird dieser Rechner zum Kassieren benutzt?", "Kasse?", "Dieser Rechner ist eine Kasse", "Hier wird nicht kassiert")
+        Select Case Quatero.Basis.WPF.EvrovanWpfMsgBox.Show("Vorgaben_Umstellungstools", "IsKasse", "Wird dieser Rechner zum Kassieren benutzt?", "Kasse?", "Dieser Rechner ist eine Kasse", "Hier wird nicht kassiert")
             Case MsgBoxResult.Yes
                 RegistryBool.SaveSetting(RegistrySection.Vorgabewerte_Benutzer, "ek_ansehen", False)
                 RegistryBool.SaveSetting(RegistrySection.Vorgabewerte_Benutzer, "KasseStarten", True)
@@ -212,7 +212,7 @@ Public Class UmstellungstoolsViewModel
         RegistryBool.SaveSetting(RegistrySection.Vorgabewerte_Benutzer, "DispoListeShortcut", True)
 
 
-        If BelletraWpfMsgBox.ShowSimple("Soll versucht werden die Bibliografie-Zugangsdaten von anderen Rechnern zu übernehmen?", "Bibliografie Zugangsdaten", "Zugangsdaten übernehmen", "Nicht übernehmen") = MsgBoxResult.Yes Then
+        If EvrovanWpfMsgBox.ShowSimple("Soll versucht werden die Bibliografie-Zugangsdaten von anderen Rechnern zu übernehmen?", "Bibliografie Zugangsdaten", "Zugangsdaten übernehmen", "Nicht übernehmen") = MsgBoxResult.Yes Then
             Dim DiscoveryVm As New ExterneBibliographieViewModel
             DiscoveryVm.AddAllBiblioSettings(True)
             DiscoveryVm.SaveZugangsdaten()
@@ -230,7 +230,7 @@ Public Class UmstellungstoolsViewModel
             VorgabeStr.GetVorgabewert("SMTPCLIENT_Username", "") <> "0" AndAlso
             VorgabeStr.GetVorgabewert("SMTPCLIENT_Password", "") <> "0" AndAlso
             VorgabeStr.GetVorgabewert("SMTPCLIENT_Absender", "") <> "0" Then
-            If BelletraWpfMsgBox.ShowSimple("Es wurden SMTP Zugangsdaten gefunden. Soll das SMTP Sende-Profil an diesem Rechner aktiviert werden?", "SMTP Profil", "SMTP aktivieren", "nicht aktivieren") = MsgBoxResult.Yes Then
+            If EvrovanWpfMsgBox.ShowSimple("Es wurden SMTP Zugangsdaten gefunden. Soll das SMTP Sende-Profil an diesem Rechner aktiviert werden?", "SMTP Profil", "SMTP aktivieren", "nicht aktivieren") = MsgBoxResult.Yes Then
                 ' The MAPI switch is stored as a Vorgabewert, the chosen interface as a registry
                 ' setting of this machine.
                 VorgabeBool.SaveVorgabewert("EmailMapiNichtVerwenden", False)

@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 Imports System.Windows
-Imports Belletra.Basis.WPF
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.WPF
+Imports Quatero.Basis.Datenbank
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 ''' <summary>

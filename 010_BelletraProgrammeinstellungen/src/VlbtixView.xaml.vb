@@ -1,5 +1,5 @@
 Imports System.Windows.Input
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 Public Class VLBTIXView
 

@@ -1,7 +1,7 @@
 Imports System.Windows
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 
 Public Class VorSchlussZahlTextView
@@ -128,7 +128,7 @@ Public Class VorSchlussZahlTextView
         Tabelle.Rows.Add(row)
 
         'Adressen
-        Dim Table3 = Belletra.Basis.Datenbank.SQLConnect.GetData(" SELECT syscolumns.name As ColumnName   FROM sysobjects   JOIN syscolumns ON sysobjects.id = syscolumns.id   JOIN systypes ON syscolumns.xtype=systypes.xtype   WHERE sysobjects.xtype='U' AND systypes.name<>'sysname'   AND sysobjects.name LIKE 'Adressen'   AND syscolumns.xusertype<>189 AND syscolumns.name <> 'AdressID' AND syscolumns.name <> 'Gruppe'  ORDER BY syscolumns.colid ", False)
+        Dim Table3 = Quatero.Basis.Datenbank.SQLConnect.GetData(" SELECT syscolumns.name As ColumnName   FROM sysobjects   JOIN syscolumns ON sysobjects.id = syscolumns.id   JOIN systypes ON syscolumns.xtype=systypes.xtype   WHERE sysobjects.xtype='U' AND systypes.name<>'sysname'   AND sysobjects.name LIKE 'Adressen'   AND syscolumns.xusertype<>189 AND syscolumns.name <> 'AdressID' AND syscolumns.name <> 'Gruppe'  ORDER BY syscolumns.colid ", False)
 
         For Each rw3 As DataRow In Table3.Rows
             row = Tabelle.NewRow
@@ -140,7 +140,7 @@ Public Class VorSchlussZahlTextView
         Next
 
         'Anzeigen
-        Dim frmTB As New Belletra.Basis.Forms.FormData(Tabelle, False, "Platzhalter - Mit Doppelklick auswählen")
+        Dim frmTB As New Quatero.Basis.Forms.FormData(Tabelle, False, "Platzhalter - Mit Doppelklick auswählen")
         frmTB.Height = 500
         frmTB.Width = 650
         frmTB.SelectDatenSatzMode = True

@@ -1,18 +1,18 @@
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports Belletra.Basis.Commands
-Imports Belletra.Basis
+Imports Quatero.Basis
 Imports System.ComponentModel
 Imports Belletra.Basis.WPF.BelletraUIModelBaseGuiTypeExtensions
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.Forms.BelletraMsgBox
-Imports Belletra.Basis.Datentypen.UtilString
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.Forms.EvrovanMsgBox
+Imports Quatero.Basis.Datentypen.UtilString
 Imports System.Windows.Controls
 Imports System.Windows.Input
 Imports Belletra.Basis.tblVorSchlussTexte
-Imports Belletra.Basis.Vorgaben
+Imports Quatero.Basis.Vorgaben
 Imports System.Windows.Threading
 Imports System.Windows
-Imports Belletra.Basis.ComKlassen.BelletraTextRTFEditorComCls
+Imports Quatero.Basis.ComKlassen.EvrovanTextRTFEditorComCls
 
 ''' <summary>
 ''' View model for one kind of predefined text, selected by Textart. It loads the matching rows,
@@ -46,7 +46,7 @@ Public Class VorSchlussZahlTextViewModel
         Dim NewList = New TextUIModelCollection With {.Kennung = CShort(Textart)}
         For Each dbrow As VorSchlussTextRow In _TexteTable.Rows
             Dim itm As New TextUIModel With {
-                    .BelletraUIModelList = NewList,
+                    .EvrovanUIModelList = NewList,
                     .Kürzel = dbrow.Nummer,
                     .Kennung = dbrow.Kennung,
                     .Kurzbezeichnung = dbrow.Bezeichnung,
@@ -89,7 +89,7 @@ Public Class VorSchlussZahlTextViewModel
         ' The row is found by the item's key values Kürzel and Kennung, and the column named by
         ' dataField is set to value.
         AddHandler NewList.ItemChanged,
-            Sub(itemChanged As TextUIModel, keys As BelletraUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
+            Sub(itemChanged As TextUIModel, keys As EvrovanUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
                 Try
                     Dim RowChanged As VorSchlussTextRow = _TexteTable.FindByNummerKennung(CStr(keys("Kürzel").PropertyValue),
                                                                                           CShort(keys("Kennung").PropertyValue))
@@ -144,7 +144,7 @@ Public Class VorSchlussZahlTextViewModel
                             ' Selecting it makes it CurrentText, unless the current text fails
                             ' validation.
                             NewItem = New TextUIModel() With {
-                                .BelletraUIModelList = TexteList,
+                                .EvrovanUIModelList = TexteList,
                                 .Kürzel = TexteList.GetNewKürzel(),
                                 .Kennung = CByte(Textart),
                                 .Kurzbezeichnung = "",
@@ -168,17 +168,17 @@ Public Class VorSchlussZahlTextViewModel
             Else
                 If _CmdRemove Is Nothing Then
                     _CmdRemove = New UiDelegateCommand(
-                        Sub(curDataGrid As BelletraDataGrid)
+                        Sub(curDataGrid As EvrovanDataGrid)
                             If TexteSelectedItem Is Nothing Then
                                 MsgBox("Sie müssen einen Datensatz auswählen!",
                                 vbOKOnly Or vbInformation, "Belletra Programmeinstellungen - Hinweis")
                                 Return
                             End If
 
-                            Dim erg As BelletraMsgBoxResult =
-                                BelletraMsgBox.Show("Soll der Text '" & Trim(NZ(TexteSelectedItem.Kürzel)) & "-" & NZ(TexteSelectedItem.Kurzbezeichnung) & "' gelöscht werden?", BelletraMsgBoxStyle.QuestionBelletraDefaultNo, "Löschen", "Nicht löschen",
+                            Dim erg As EvrovanMsgBoxResult =
+                                EvrovanMsgBox.Show("Soll der Text '" & Trim(NZ(TexteSelectedItem.Kürzel)) & "-" & NZ(TexteSelectedItem.Kurzbezeichnung) & "' gelöscht werden?", EvrovanMsgBoxStyle.QuestionBelletraDefaultNo, "Löschen", "Nicht löschen",
                                                              "ProgEinstellungen", "TextLöschen", "Text löschen Frage")
-                            If erg = BelletraMsgBoxResult.Yes Then
+                            If erg = EvrovanMsgBoxResult.EvrovanYes Then
                                 ' Remove raises ItemDeleted, which deletes the row in the database
                                 ' immediately.
                                 TexteList.Remove(TexteSelectedItem)
@@ -199,9 +199,9 @@ Public Class VorSchlussZahlTextViewModel
             Else
                 If _CmdOpenEditor Is Nothing Then
                     _CmdOpenEditor = New UiDelegateCommand(
-                        Sub(txtText As BelletraTextBox)
+                        Sub(txtText As EvrovanTextBox)
                             If CurrentText IsNot Nothing Then
-                                Dim editor As New BelletraTextRTFEditor()
+                                Dim editor As New EvrovanTextRTFEditor()
 
 
                                 ' The editor hands the edited text back through this callback.

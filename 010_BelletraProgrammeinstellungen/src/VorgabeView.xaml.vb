@@ -3,7 +3,7 @@ Imports System.Windows.Controls
 Imports Belletra.ApiConnector
 Imports System.Linq.Expressions
 Imports Belletra.Programmeinstellungen.Schnittstellen
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports Belletra.Basis.WPF.Controls
 Imports Belletra.Basis.Tools
 
@@ -21,7 +21,7 @@ End Class
 ''' same value raises no PropertyChanged.
 ''' </summary>
 Public Class FilialModulV2_EventintervalleViewModel
-    Inherits Belletra.Basis.WPF.ViewModelNotifyPropertyChanged
+    Inherits Quatero.Basis.WPF.ViewModelNotifyPropertyChanged
 
     Private _EventAbrufIntervall As Integer
     Private _EvenNachsendeIntervall As Integer

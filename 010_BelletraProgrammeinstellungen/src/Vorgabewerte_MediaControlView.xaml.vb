@@ -1,4 +1,4 @@
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 ''' <summary>
@@ -13,12 +13,12 @@ Public Class Vorgabewerte_MediaControlView
         InitializeComponent()
 
         ' A fixed default folder is used when no value is stored.
-        Dim pfad As String = Basis.Vorgaben.VorgabeStr.GetVorgabewert("mediacontrol_LokalPfad", "C:\Temp\TELNOREN\")
+        Dim pfad As String = Quatero.Basis.Vorgaben.VorgabeStr.GetVorgabewert("mediacontrol_LokalPfad", "C:\Temp\TELNOREN\")
 
         ' The check runs in the constructor, so the prompt appears each time the page is created,
         ' before it is displayed.
         If Not IO.Directory.Exists(pfad) Then
-            If Basis.WPF.BelletraWpfMsgBox.Show("Form_Vorgabewerte_MediaControl_Entertainment", "Pfad fehlt", "Der lokale Pfad existiert nicht. Soll er jetzt angelegt werden?", "Hinweis", "Pfad jetzt anlegen", "Kein Pfad anlegen") = MsgBoxResult.Yes Then
+            If Quatero.Basis.WPF.EvrovanWpfMsgBox.Show("Form_Vorgabewerte_MediaControl_Entertainment", "Pfad fehlt", "Der lokale Pfad existiert nicht. Soll er jetzt angelegt werden?", "Hinweis", "Pfad jetzt anlegen", "Kein Pfad anlegen") = MsgBoxResult.Yes Then
                 ' The folder is created only on Yes. On No, the page still opens with the folder
                 ' missing.
                 MkDir(pfad)

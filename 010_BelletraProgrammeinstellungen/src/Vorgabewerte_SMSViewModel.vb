@@ -1,4 +1,4 @@
-Imports BelleTra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports BelleTra.Adressen.Allgemein
 Imports System.Windows.Input
 Imports System.Windows.Forms

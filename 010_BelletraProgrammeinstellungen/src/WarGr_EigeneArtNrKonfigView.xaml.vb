@@ -5,7 +5,7 @@ Public Class WarGr_EigeneArtNrKonfigView
     Inherits VorgabeViewControl
 
 
-    Dim objEigeneArtNr As Basis.Datenbank.SqlConnectResult
+    Dim objEigeneArtNr As Quatero.Basis.Datenbank.SqlConnectResult
 
     ''' <summary>
     ''' When saving fails and the page is backed by this view model, the page is set back as the

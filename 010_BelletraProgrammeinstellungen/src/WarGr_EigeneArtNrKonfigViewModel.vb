@@ -2,11 +2,11 @@ Imports System.ComponentModel
 Imports System.Windows
 Imports System.Windows.Documents
 Imports System.Windows.Markup
-Imports Belletra.Basis
-Imports Belletra.Basis.WPF
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis
+Imports Quatero.Basis.WPF
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Forms
 
 ''' <summary>
 ''' Lists the start article numbers of the own article number range per product group. Edits to the
@@ -40,7 +40,7 @@ Public Class WarGr_EigeneArtNrKonfigViewModel
 
         Dim neueArtikel_WarGr_EigeneArtNrCollection As New ArtikelWarGrEigeneArtNrCollection
         For Each drArtikel_WarGr_EigeneArtNr As Global.Belletra.Basis.tblArtikel_WarGr_EigeneArtNr.Artikel_WarGr_EigeneArtNrRow In dtArtikel_WarGr_EigeneArtNrTable.Rows
-            Dim newArtikel_WarGr_EigeneArtNr As New ArtikelWarGrEigeneArtNrUIModel() With {.BelletraUIModelList = neueArtikel_WarGr_EigeneArtNrCollection, _
+            Dim newArtikel_WarGr_EigeneArtNr As New ArtikelWarGrEigeneArtNrUIModel() With {.EvrovanUIModelList = neueArtikel_WarGr_EigeneArtNrCollection, _
             .WarGr = drArtikel_WarGr_EigeneArtNr.WarGr,
             .AnfangEigeneArtikelNummer = drArtikel_WarGr_EigeneArtNr.AnfangEigeneArtikelNummer}
             neueArtikel_WarGr_EigeneArtNrCollection.Add(newArtikel_WarGr_EigeneArtNr)
@@ -68,7 +68,7 @@ Public Class WarGr_EigeneArtNrKonfigViewModel
                                                                             Dim drArtikel_WarGr_EigeneArtNrRow As tblArtikel_WarGr_EigeneArtNr.Artikel_WarGr_EigeneArtNrRow = dtArtikel_WarGr_EigeneArtNrTable.FindByWarGr(deletedItem.WarGr)
                                                                             If drArtikel_WarGr_EigeneArtNrRow IsNot Nothing Then drArtikel_WarGr_EigeneArtNrRow.Delete()
                                                                         End Sub
-        AddHandler neueArtikel_WarGr_EigeneArtNrCollection.ItemChanged, Sub(itemChanged As ArtikelWarGrEigeneArtNrUIModel, keys As BelletraUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
+        AddHandler neueArtikel_WarGr_EigeneArtNrCollection.ItemChanged, Sub(itemChanged As ArtikelWarGrEigeneArtNrUIModel, keys As EvrovanUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
                                                                             Try
                                                                                 ' The row is found by the key value passed in keys.
                                                                                 ' If no row matches, the exception is swallowed and
@@ -138,7 +138,7 @@ Public Class WarGr_EigeneArtNrKonfigViewModel
 
             ' The grid arrives as the command parameter and may be Nothing. In that case the grid
             ' refresh is skipped.
-            If _CmdRemove Is Nothing Then _CmdRemove = New UiDelegateCommand(Sub(currentDataGrid As BelletraDataGrid)
+            If _CmdRemove Is Nothing Then _CmdRemove = New UiDelegateCommand(Sub(currentDataGrid As EvrovanDataGrid)
                                                                                  If Me.ListSelectedValue Is Nothing Then
                                                                                      MsgBox("Sie müssen einen Datensatz auswählen!", MsgBoxStyle.Information, "Belletra Programmeinstellungen - Hinweis")
                                                                                      Exit Sub
@@ -146,10 +146,10 @@ Public Class WarGr_EigeneArtNrKonfigViewModel
                                                                                  End If
                                                                                  ' No is the default answer. Only Yes removes the
                                                                                  ' entry.
-                                                                                 If BelletraMsgBox.Show("Soll die Artikelnummer '" & Trim(NZ(ListSelectedValue.AnfangEigeneArtikelNummer)) & "' gelöscht werden?", _
-                                                                                                     BelletraMsgBoxStyle.Question Or BelletraMsgBoxStyle.Default_AntwortenNein _
-                                                                                                   Or BelletraMsgBoxStyle.AntwortLöschen Or BelletraMsgBoxStyle.AntwortNichtLöschen Or BelletraMsgBoxStyle.MaterialDesign, _
-                                                                                          "Löschen", "Nicht löschen", "ProgEinstellungen", "TextLöschen", "Text löschen Frage") = BelletraMsgBoxResult.TaskDialogResult_Yes Then
+                                                                                 If EvrovanMsgBox.Show("Soll die Artikelnummer '" & Trim(NZ(ListSelectedValue.AnfangEigeneArtikelNummer)) & "' gelöscht werden?", _
+                                                                                                     EvrovanMsgBoxStyle.PictureInformation Or EvrovanMsgBoxStyle.Default_AntwortenNein _
+                                                                                                   Or EvrovanMsgBoxStyle.AntwortLöschen Or EvrovanMsgBoxStyle.AntwortNichtLöschen Or EvrovanMsgBoxStyle.MaterialDesign, _
+                                                                                          "Löschen", "Nicht löschen", "ProgEinstellungen", "TextLöschen", "Text löschen Frage") = EvrovanMsgBoxResult.EvrovanYes Then
                                                                                      Dim objDeletedAnwender As ArtikelWarGrEigeneArtNrUIModel = Me.ListSelectedValue
 
                                                                                      Me.Artikel_WarGr_EigeneArtNrList.Remove(objDeletedAnwender)
@@ -254,7 +254,7 @@ Public Class WarGr_EigeneArtNrKonfigViewModel
 End Class
 
 Public Class ArtikelWarGrEigeneArtNrCollection
-    Inherits BelletraUIModelBaseObservableCollection(Of ArtikelWarGrEigeneArtNrUIModel)
+    Inherits EvrovanUIModelBaseObservableCollection(Of ArtikelWarGrEigeneArtNrUIModel)
 
 
 
@@ -264,13 +264,13 @@ End Class
 ''' One row of the grid. The attributes tie each property to a database column and set its limits.
 ''' </summary>
 Public Class ArtikelWarGrEigeneArtNrUIModel
-    Inherits BelletraUIModelBase
+    Inherits EvrovanUIModelBase
 
     Private _WarGr As String
     ''' <summary>
     ''' WarGr is the primary key and must not be empty or null. It has at most 6 characters.
     ''' </summary>
-    <BelletraUIModel(DataField:="WarGr", PrimaryKey:=True, EmptyStringAllowed:=False, NullAllowed:=False, MaxStringLength:=6)>
+    <EvrovanUIModel(DataField:="WarGr", PrimaryKey:=True, EmptyStringAllowed:=False, NullAllowed:=False, MaxStringLength:=6)>
     Public Property WarGr() As String
         Get
             Return _WarGr
@@ -286,7 +286,7 @@ Public Class ArtikelWarGrEigeneArtNrUIModel
     ''' At most 10 characters, matching the input mask's MaxLength and the length of the generated
     ''' start numbers.
     ''' </summary>
-    <BelletraUIModel(DataField:="AnfangEigeneArtikelnummer", MaxStringLength:=10)>
+    <EvrovanUIModel(DataField:="AnfangEigeneArtikelnummer", MaxStringLength:=10)>
     Public Property AnfangEigeneArtikelNummer() As String
         Get
             Return _AnfangEigeneArtikelNummer

@@ -1,6 +1,6 @@
 Imports System.Windows
 Imports System.Windows.Controls
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports BelleTra.Adressen.Allgemein
 Public Class WareneingangWizzardView
     Inherits Schnittstellen.VorgabeViewControl
@@ -8,7 +8,7 @@ Public Class WareneingangWizzardView
 #Region " Variablen und Damit verbundene "
 
     'Verbindung zur Datenbank
-    Private objWizzard As Basis.Datenbank.SqlConnectResult
+    Private objWizzard As Quatero.Basis.Datenbank.SqlConnectResult
 
 #End Region
 
@@ -123,9 +123,9 @@ Public Class WareneingangWizzardView
     Private Sub UpdateWizzardPar(SortId As Integer, Parameter As String)
         ' Delete then insert keeps at most one type-1 parameter per SortID, keyed by the step's
         ' Reihenfolge. It is written at once, separate from the unload save.
-        Belletra.Basis.Datenbank.SQLConnect.RunSql("DELETE FROM Artikel_WareneingangWizzard_Par WHERE SortID=" & SortId & " AND Parametertyp=1", True, True, 30)
+        Quatero.Basis.Datenbank.SQLConnect.RunSql("DELETE FROM Artikel_WareneingangWizzard_Par WHERE SortID=" & SortId & " AND Parametertyp=1", True, True, 30)
         ' Doubling single quotes keeps the parameter inside the SQL string literal.
-        Belletra.Basis.Datenbank.SQLConnect.RunSql("INSERT INTO Artikel_WareneingangWizzard_Par(SortID,ParameterTyp,Parameter) VALUES(" & SortId & ",1,'" & Replace(Parameter, "'", "''") & "')", True, True, 30)
+        Quatero.Basis.Datenbank.SQLConnect.RunSql("INSERT INTO Artikel_WareneingangWizzard_Par(SortID,ParameterTyp,Parameter) VALUES(" & SortId & ",1,'" & Replace(Parameter, "'", "''") & "')", True, True, 30)
 
     End Sub
 

@@ -2,9 +2,9 @@ Imports System.ComponentModel
 Imports System.Data.SqlClient
 Imports System.Runtime.CompilerServices
 Imports System.Windows.Controls
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 

@@ -1,9 +1,9 @@
 Imports Belletra.Basis.tblWarengruppen
 Imports Belletra.Basis.tblWarengruppenTableAdapters
 Imports Belletra.Programmeinstellungen.Schnittstellen
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.WPF
 
 
 
@@ -34,7 +34,7 @@ Public Class Warengruppen_EigeneViewModel    : Inherits ViewModelNotifyPropertyC
 
         For Each row As WarengruppenRow In dtWarengruppenTable
             Dim newKunde As New Warengruppen_EigeneUIModel
-            newKunde.BelletraUIModelList = list
+            newKunde.EvrovanUIModelList = list
             ' Setting Warengruppe also runs a count query on Artikel to fill AnzahlTitel, so
             ' loading costs one query per product group.
             newKunde.Warengruppe = row.Warengruppe
@@ -101,7 +101,7 @@ Public Class Warengruppen_EigeneViewModel    : Inherits ViewModelNotifyPropertyC
 
         ' dataField must name a column of the table. Otherwise the indexer throws and the Catch
         ' absorbs it.
-        AddHandler list.ItemChanged, Sub(itemChanged As Warengruppen_EigeneUIModel, keys As BelletraUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
+        AddHandler list.ItemChanged, Sub(itemChanged As Warengruppen_EigeneUIModel, keys As EvrovanUIModelBase.PrimaryKeyPropertyCollection, dataField As String, value As Object)
                                          Try
 
 
@@ -175,13 +175,13 @@ Public Class Warengruppen_EigeneViewModel    : Inherits ViewModelNotifyPropertyC
     Public ReadOnly Property CmdRemove As System.Windows.Input.ICommand
         Get
             ' The parameter is the grid and may be Nothing, which skips the refresh.
-            If _CmdRemove Is Nothing Then _CmdRemove = New UiDelegateCommand(Sub(currentDataGrid As BelletraDataGrid)
+            If _CmdRemove Is Nothing Then _CmdRemove = New UiDelegateCommand(Sub(currentDataGrid As EvrovanDataGrid)
                                                                                  If ListSelectedItem Is Nothing Then
                                                                                      MsgBox("Sie müssen ein Datensatz auswählen!", MsgBoxStyle.Information, "Belletra Programmeinstellungen - Hinweis")
                                                                                      Return
                                                                                  End If
-                                                                                 Select Case Forms.BelletraMsgBox.Show("Soll die Warengruppe gelöscht werden?", Forms.BelletraMsgBoxStyle.Information + Forms.BelletraMsgBoxStyle.DefaultButton2 + Forms.BelletraMsgBoxStyle.Yes + Forms.BelletraMsgBoxStyle.No, "Löschen", "Nicht löschen", "ProgEinstellungen", "Löschen", "Warengruppen löschen Frage")
-                                                                                     Case Forms.BelletraMsgBoxResult.Yes
+                                                                                 Select Case Forms.EvrovanMsgBox.Show("Soll die Warengruppe gelöscht werden?", Forms.EvrovanMsgBoxStyle.PictureInformation + Forms.EvrovanMsgBoxStyle.DefaultButtonNo + Forms.EvrovanMsgBoxStyle.Yes + Forms.EvrovanMsgBoxStyle.No, "Löschen", "Nicht löschen", "ProgEinstellungen", "Löschen", "Warengruppen löschen Frage")
+                                                                                     Case Forms.EvrovanMsgBoxResult.EvrovanYes
                                                                                          WarengruppenList.Remove(ListSelectedItem)
                                                                                          If currentDataGrid IsNot Nothing Then currentDataGrid.CommitAndRefresh()
                                                                                  End Select
@@ -264,12 +264,12 @@ Public Class RundungsschemaListObjekt
 End Class
 
 
-Public Class Warengruppen_EigeneUIModelCollection   : Inherits BelletraUIModelBaseObservableCollection(Of Warengruppen_EigeneUIModel)
+Public Class Warengruppen_EigeneUIModelCollection   : Inherits EvrovanUIModelBaseObservableCollection(Of Warengruppen_EigeneUIModel)
 
 End Class
 
 
-Public Class Warengruppen_EigeneUIModel    : Inherits BelletraUIModelBase
+Public Class Warengruppen_EigeneUIModel    : Inherits EvrovanUIModelBase
 
     Private _Warengruppe As String
     Private _Bezeichnung As String
@@ -294,7 +294,7 @@ Public Class Warengruppen_EigeneUIModel    : Inherits BelletraUIModelBase
     ''' The handlers find rows by this value alone, so two groups with the same Warengruppe resolve
     ''' to the same row.
     ''' </summary>
-    <BelletraUIModel(DataField:="Warengruppe", NullAllowed:=True, EmptyStringAllowed:=False, PrimaryKey:=True, MaxStringLength:=200, UniqueField:=False)>
+    <EvrovanUIModel(DataField:="Warengruppe", NullAllowed:=True, EmptyStringAllowed:=False, PrimaryKey:=True, MaxStringLength:=200, UniqueField:=False)>
     Public Property Warengruppe As String
         Get
             Return _Warengruppe
@@ -314,7 +314,7 @@ Public Class Warengruppen_EigeneUIModel    : Inherits BelletraUIModelBase
     ''' <summary>
     ''' Also flagged PrimaryKey, although the table lookups use only Warengruppe.
     ''' </summary>
-    <BelletraUIModel(DataField:="Bezeichnung", NullAllowed:=True, EmptyStringAllowed:=False, PrimaryKey:=True, MaxStringLength:=50, UniqueField:=False)>
+    <EvrovanUIModel(DataField:="Bezeichnung", NullAllowed:=True, EmptyStringAllowed:=False, PrimaryKey:=True, MaxStringLength:=50, UniqueField:=False)>
     Public Property Bezeichnung As String
         Get
             Return _Bezeichnung
@@ -326,7 +326,7 @@ Public Class Warengruppen_EigeneUIModel    : Inherits BelletraUIModelBase
         End Set
     End Property
 
-    <BelletraUIModel(DataField:="Regalmeter", NullAllowed:=True)>
+    <EvrovanUIModel(DataField:="Regalmeter", NullAllowed:=True)>
     Public Property Regalmeter As Double
         Get
             Return _Regalmeter
@@ -338,7 +338,7 @@ Public Class Warengruppen_EigeneUIModel    : Inherits BelletraUIModelBase
         End Set
     End Property
 
-    <BelletraUIModel(DataField:="Anzahlung", NullAllowed:=True)>
+    <EvrovanUIModel(DataField:="Anzahlung", NullAllowed:=True)>
     Public Property Anzahlung As Boolean
         Get
             Return _Anzahlung
@@ -353,7 +353,7 @@ Public Class Warengruppen_EigeneUIModel    : Inherits BelletraUIModelBase
     ''' <summary>
     ''' This DataField differs only in case from the row's UseRundungID column.
     ''' </summary>
-    <BelletraUIModel(DataField:="USERundungID", NullAllowed:=True)>
+    <EvrovanUIModel(DataField:="USERundungID", NullAllowed:=True)>
     Public Property USERundungID As Integer
         Get
             Return _USERundungID
@@ -365,7 +365,7 @@ Public Class Warengruppen_EigeneUIModel    : Inherits BelletraUIModelBase
         End Set
     End Property
 
-    <BelletraUIModel(DataField:="BratavanRegal", NullAllowed:=False)>
+    <EvrovanUIModel(DataField:="BratavanRegal", NullAllowed:=False)>
     Public Property BratavanRegal As Boolean
         Get
             Return _BratavanRegal

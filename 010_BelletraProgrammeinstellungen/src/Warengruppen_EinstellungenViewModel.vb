@@ -1,6 +1,6 @@
 Imports Belletra.Basis.tblWarengruppen
 Imports Belletra.Basis.tblWarengruppenTableAdapters
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 ''' <summary>
 ''' View model for choosing the product group system. It lists the existing groups by key and

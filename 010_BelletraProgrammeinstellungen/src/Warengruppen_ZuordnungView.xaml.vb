@@ -6,10 +6,10 @@ Imports System.Runtime.CompilerServices
 Imports System.Windows
 Imports System.Windows.Controls
 Imports System.Windows.Media
-Imports Belletra.Basis
+Imports Quatero.Basis
 Imports Belletra.Basis.Allgemein.Objekt
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 Public Class Warengruppen_ZuordnungView
@@ -212,7 +212,7 @@ Public Class Warengruppen_ZuordnungViewModel
     ''' Deleted placeholders are removed from the database by Update, and the constructor re-creates
     ''' them on the next open. Returns True whenever Update does not throw.
     ''' </summary>
-    Public Function Unload_VorgabewerteSaveValues(currentDataGrid As Basis.WPF.BelletraDataGrid) As Boolean
+    Public Function Unload_VorgabewerteSaveValues(currentDataGrid As Quatero.Basis.WPF.EvrovanDataGrid) As Boolean
         ' Löschen der Zeilen, die die Bedingungen erfüllen
         For Each row In dtWarGrZuordnung
             If String.IsNullOrWhiteSpace(row.WarGr_KNO) OrElse row.WarGr_LiBraS = "0000" Then

@@ -1,5 +1,5 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.WPF
 Imports Belletra.Kasse.Daten
 Imports Belletra.Kasse.Daten.Vorgabewerte
 

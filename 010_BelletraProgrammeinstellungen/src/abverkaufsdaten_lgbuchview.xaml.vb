@@ -1,5 +1,5 @@
 Imports System.Windows
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 ''' <summary>
@@ -16,7 +16,7 @@ Public Class Abverkaufsdaten_LGBuchView
         ' An empty path is skipped, so no prompt appears while no export folder is set.
         If Not LokalerPfad.Text = "" Then
             If Not IO.Directory.Exists(LokalerPfad.Text) Then
-                If BelletraWpfMsgBox.Show("Form_Vorgabewerte_Abverkaufsdaten_LGBuch", "Pfad Fehlt", "Der lokale Pfad exitiert nicht. Soll er jetzt angelegt werden?", "Pfad Fehlt", "Pfad jetzt anlegen", "Kein pfad anlegen") = MsgBoxResult.Yes Then
+                If EvrovanWpfMsgBox.Show("Form_Vorgabewerte_Abverkaufsdaten_LGBuch", "Pfad Fehlt", "Der lokale Pfad exitiert nicht. Soll er jetzt angelegt werden?", "Pfad Fehlt", "Pfad jetzt anlegen", "Kein pfad anlegen") = MsgBoxResult.Yes Then
                     ' The folder is created only after the user confirms. CreateDirectory also
                     ' creates any missing parent folders.
                     IO.Directory.CreateDirectory(LokalerPfad.Text)

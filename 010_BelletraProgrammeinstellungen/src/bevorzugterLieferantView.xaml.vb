@@ -1,7 +1,7 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 Imports System.ComponentModel
 Imports System.Windows.Controls
@@ -105,11 +105,11 @@ Public Class BevorzugterLieferantViewModel
 
 
 	Public Class BevorzugterLieferantUIModelCollection
-		Inherits BelletraUIModelBaseObservableCollection(Of BevorzugterLieferantUIModel)
+		Inherits EvrovanUIModelBaseObservableCollection(Of BevorzugterLieferantUIModel)
 	End Class
 
 	Public Class BevorzugterLieferantAuswahlUIModelCollection
-		Inherits BelletraUIModelBaseObservableCollection(Of BevorzugterLieferantAuswahlObjekt)
+		Inherits EvrovanUIModelBaseObservableCollection(Of BevorzugterLieferantAuswahlObjekt)
 	End Class
 
 
@@ -146,7 +146,7 @@ Public Class BevorzugterLieferantViewModel
 
 			Dim newFavLieferant As New BevorzugterLieferantUIModel
 
-			newFavLieferant.BelletraUIModelList = newList
+			newFavLieferant.EvrovanUIModelList = newList
 			newFavLieferant.ID = Liefer.ID
 			newFavLieferant.LieferantNr = Liefer.LieferantNr
 			' SuchName and Name1 are read by column position, so the rows from
@@ -300,7 +300,7 @@ Public Class BevorzugterLieferantViewModel
 
 		Dim newFavLieferant As New BevorzugterLieferantUIModel
 
-		newFavLieferant.BelletraUIModelList = Me.FavLieferantListe
+		newFavLieferant.EvrovanUIModelList = Me.FavLieferantListe
 		newFavLieferant.LieferantNr = LieferantNr
 		newFavLieferant.SuchName = SuchName
 		newFavLieferant.Name1 = Name1
@@ -354,7 +354,7 @@ Public Class BevorzugterLieferantViewModel
 	''' The grid comes from the delete button's CommandParameter. Its SelectedIndex is used as
 	''' the list index, so grid rows must stay in list order.
 	''' </summary>
-	Private Sub RemoveClicked(currentDataGrid As BelletraDataGrid)
+	Private Sub RemoveClicked(currentDataGrid As EvrovanDataGrid)
 
 		If (Me.FavLieferantListe Is Nothing OrElse Me.FavLieferantListe.Count = 0) OrElse
 			currentDataGrid.SelectedIndex < 0 Then
@@ -364,12 +364,12 @@ Public Class BevorzugterLieferantViewModel
 		Else
 
 			' Only a Yes answer removes. Any other result leaves list and table untouched.
-			Dim Ergebnis As BelletraMsgBoxResult = BelletraMsgBox.Show("Soll der bevorzute Lieferant gelöscht werden?",
-															 BelletraMsgBoxStyle.FourDesign, "Löschen",
+			Dim Ergebnis As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Soll der bevorzute Lieferant gelöscht werden?",
+															 EvrovanMsgBoxStyle.FourDesign, "Löschen",
 															 "Nicht löschen", "ProgEinstellungen", "Löschen",
 															 "Bevorzugter Lieferant löschen Frage")
 
-			If (Ergebnis = BelletraMsgBoxResult.Yes) Then
+			If (Ergebnis = EvrovanMsgBoxResult.EvrovanYes) Then
 
 				' Removing raises ItemDeleted, which marks the table row as deleted. The
 				' database changes on the next save.
@@ -396,7 +396,7 @@ End Class
 ''' LieferantNr of the new item.
 ''' </summary>
 Public Class BevorzugterLieferantAuswahlObjekt
-	Inherits BelletraUIModelBase
+	Inherits EvrovanUIModelBase
 
 	Public Property Nummer As Integer
 	Public Property SuchName As String
@@ -405,10 +405,10 @@ Public Class BevorzugterLieferantAuswahlObjekt
 End Class
 
 Public Class BevorzugterLieferantUIModel
-	Inherits BelletraUIModelBase
+	Inherits EvrovanUIModelBase
 
 	Private _ID As Integer
-	<BelletraUIModelAttribute(DataField:="ID", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
+	<EvrovanUIModelAttribute(DataField:="ID", PrimaryKey:=True, NullAllowed:=False, EmptyStringAllowed:=False)>
 	Public Property ID As Integer
 		Get
 			Return Me._ID
@@ -425,7 +425,7 @@ Public Class BevorzugterLieferantUIModel
 	End Property
 
 	Private _LieferantNr As Integer
-	<BelletraUIModelAttribute(DataField:="LieferantNr", NullAllowed:=False)>
+	<EvrovanUIModelAttribute(DataField:="LieferantNr", NullAllowed:=False)>
 	Public Property LieferantNr As Integer
 		Get
 			Return Me._LieferantNr
@@ -442,7 +442,7 @@ Public Class BevorzugterLieferantUIModel
 	End Property
 
 	Private _SuchName As String
-	<BelletraUIModelAttribute(DataField:="SuchName", MaxStringLength:=40)>
+	<EvrovanUIModelAttribute(DataField:="SuchName", MaxStringLength:=40)>
 	Public Property SuchName As String
 		Get
 			Return Me._SuchName
@@ -459,7 +459,7 @@ Public Class BevorzugterLieferantUIModel
 	End Property
 
 	Private _Name1 As String
-	<BelletraUIModelAttribute(DataField:="Name1", MaxStringLength:=40)>
+	<EvrovanUIModelAttribute(DataField:="Name1", MaxStringLength:=40)>
 	Public Property Name1 As String
 		Get
 			Return Me._Name1

@@ -6,7 +6,7 @@ Imports System.Diagnostics
 Imports System.Windows
 Imports System.Windows.Controls
 
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports Belletra.Kasse
 Imports Belletra.Kasse.Daten
 

@@ -1,9 +1,9 @@
-Imports BelleTra.Basis.Datenbank
+Imports Quatero.Basis.Datenbank
 Imports System.Data.SqlClient
 Imports System.Windows
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 
@@ -43,25 +43,25 @@ Public Class eigeneFirmendatenView
         With Me
             'Firmenname prüfen
             If UtilString.IsStringLeer(.txtName.Text) Then
-                BelletraWpfMsgBox.ShowOK("Es wurde kein Firmenname (Bezeichnung 1) eingetragen.")
+                EvrovanWpfMsgBox.ShowOK("Es wurde kein Firmenname (Bezeichnung 1) eingetragen.")
                 Return
             End If
 
             'Strasse prüfen
             If UtilString.IsStringLeer(.txtStrasse.Text) Then
-                BelletraWpfMsgBox.ShowOK("Es wurde keine Strasse eingetragen.")
+                EvrovanWpfMsgBox.ShowOK("Es wurde keine Strasse eingetragen.")
                 Return
             End If
 
             'Ort prüfen
             If UtilString.IsStringLeer(.txtOrt.Text) Then
-                BelletraWpfMsgBox.ShowOK("Es wurde kein Ort eingetragen.")
+                EvrovanWpfMsgBox.ShowOK("Es wurde kein Ort eingetragen.")
                 Return
             End If
 
             'PLZ prüfen
             If UtilString.IsStringLeer(.txtPLZ.Text) Then
-                BelletraWpfMsgBox.ShowOK("Es wurde keine Postleitzahl eingetragen.")
+                EvrovanWpfMsgBox.ShowOK("Es wurde keine Postleitzahl eingetragen.")
                 Return
             End If
 
@@ -79,7 +79,7 @@ Public Class eigeneFirmendatenView
 
             'Zeichenanzahl prüfen
             If AbsenderLine.Length > 70 Then
-                BelletraWpfMsgBox.ShowOK(String.Format("Der zusammengesetzte Adresszeile darf maximal 70 Zeichen lang sein.{0}{1}{2}Länge:{3}",
+                EvrovanWpfMsgBox.ShowOK(String.Format("Der zusammengesetzte Adresszeile darf maximal 70 Zeichen lang sein.{0}{1}{2}Länge:{3}",
                                                       System.Environment.NewLine,
                                                       AbsenderLine,
                                                       System.Environment.NewLine,
@@ -89,15 +89,15 @@ Public Class eigeneFirmendatenView
 
             ' Only the first button ("Absenderzeile eintragen") writes. Any other result leaves
             ' the database as it is.
-            If BelletraWpfMsgBox.ShowSimple(String.Format("Soll folgende Adresse als globale Absender-Zeile in den Druckeinstellungen hinterlegt werden?{0}{1}{2}",
+            If EvrovanWpfMsgBox.ShowSimple(String.Format("Soll folgende Adresse als globale Absender-Zeile in den Druckeinstellungen hinterlegt werden?{0}{1}{2}",
                                                          System.Environment.NewLine,
                                                          System.Environment.NewLine,
                                                          AbsenderLine),
                                            "Absenderzeile festlegen",
                                            "Absenderzeile eintragen",
                                            "Abbrechen",
-                                           BelletraWpfMsgBox.FocusedButton.withoutFocus,
-                                           BelletraWpfMsgBox.MsgBoxStyle.Hinweis) = BelletraWpfMsgBox.MsgBoxResult.MsgBoxButton1 Then
+                                           EvrovanWpfMsgBox.FocusedButton.withoutFocus,
+                                           EvrovanWpfMsgBox.MsgBoxStyle.Hinweis) = EvrovanWpfMsgBox.MsgBoxResult.MsgBoxButton1 Then
 
                 Dim objCommand As SqlCommand
                 objCommand = SQLConnect.GetSqlCon.CreateCommand
@@ -109,7 +109,7 @@ Public Class eigeneFirmendatenView
                 objCommand.Parameters.Add("@Absender", SqlDbType.NVarChar, 70).Value = AbsenderLine
                 objCommand.ExecuteNonQuery()
 
-                BelletraWpfMsgBox.ShowOK("Absenderzeile wurde eingetragen")
+                EvrovanWpfMsgBox.ShowOK("Absenderzeile wurde eingetragen")
             End If
 
         End With

@@ -4,7 +4,7 @@ Option Strict On
 Option Infer Off
 
 Imports Belletra.Programmeinstellungen.Schnittstellen
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 Public Class EmailView
     Inherits VorgabeViewControl

@@ -17,7 +17,7 @@ Public Class eRechnungView
 End Class
 
 Public Class ModeleRechnung
-    Inherits Basis.WPF.ViewModelNotifyPropertyChanged
+    Inherits Quatero.Basis.WPF.ViewModelNotifyPropertyChanged
 
 #Region "Public Property eRechnung"
     ''' <summary>

@@ -1,5 +1,5 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
 Imports Belletra.Programmeinstellungen.Schnittstellen
 Imports System.Windows
 

@@ -1,10 +1,10 @@
 using Microsoft.VisualBasic;
 using System;
 using Microsoft.Office.Interop.Access;
-using Belletra.Basis.Datenbank;
-using Belletra.Basis.Registry;
+using Quatero.Basis.Datenbank;
+using Quatero.Basis.Registry;
 using System.IO;
-using Belletra.Basis;
+using Quatero.Basis;
 
 using System.Runtime.InteropServices;
 

@@ -2,7 +2,7 @@ Imports Belletra.Controls
 
 Public Class belletraPlatzhalterBriefRTFTextBox
 
-    Inherits Belletra_RichTextBox
+    Inherits Evrovan_RichTextBox
 
 #Region " Windows Form Designer generated code "
 

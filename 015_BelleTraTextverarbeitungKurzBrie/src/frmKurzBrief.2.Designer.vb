@@ -1,54 +1,54 @@
 Partial Class frmKurzBrief
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
-    Friend WithEvents cmdDrucken As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents cmdDrucken As Quatero.Controls.EvrovanButton
     Friend WithEvents GBoxEditor As System.Windows.Forms.GroupBox
-    Friend WithEvents SubFormHolderKurzBrief As Belletra.Basis.Controls.SubFormHolder
+    Friend WithEvents SubFormHolderKurzBrief As Quatero.Controls.SubFormHolder
     Friend WithEvents GBoxAdr As System.Windows.Forms.GroupBox
-    Friend WithEvents cmdAdrSuchen As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents cmdAdrSuchen As Quatero.Controls.EvrovanButton
     Friend WithEvents lblzuHänden As System.Windows.Forms.Label
-    Friend WithEvents txtLand As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtOrt As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtLand As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtOrt As Quatero.Controls.EvrovanTextBox
     Friend WithEvents lblOrt As System.Windows.Forms.Label
-    Friend WithEvents txtPLZ As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtPLZ As Quatero.Controls.EvrovanTextBox
     Friend WithEvents lblPLZ As System.Windows.Forms.Label
-    Friend WithEvents txtStraße As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtStraße As Quatero.Controls.EvrovanTextBox
     Friend WithEvents lblStraße As System.Windows.Forms.Label
-    Friend WithEvents txtName2 As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtName2 As Quatero.Controls.EvrovanTextBox
     Friend WithEvents lblName2 As System.Windows.Forms.Label
-    Friend WithEvents txtName1 As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtName1 As Quatero.Controls.EvrovanTextBox
     Friend WithEvents lblName1 As System.Windows.Forms.Label
     Friend WithEvents lblAnrede As System.Windows.Forms.Label
-    Friend WithEvents txtAnrede As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtAnrede As Quatero.Controls.EvrovanTextBox
     Friend WithEvents GBoxZ As System.Windows.Forms.GroupBox
-    Friend WithEvents txtSachbearbeiter As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtIZeichen As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtUZeichen As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtSachbearbeiter As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtIZeichen As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtUZeichen As Quatero.Controls.EvrovanTextBox
     Friend WithEvents lblUnserZeichen As System.Windows.Forms.Label
     Friend WithEvents lblIhrZeichen As System.Windows.Forms.Label
     Friend WithEvents lblSachbearbeiter As System.Windows.Forms.Label
     Friend WithEvents lblBetreff As System.Windows.Forms.Label
-    Friend WithEvents txtBetreff As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents cmdAusblenden2 As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents txtzuHänden As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents cmdAusblenden As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents txtBetreff As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents cmdAusblenden2 As Quatero.Controls.EvrovanButton
+    Friend WithEvents txtzuHänden As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents cmdAusblenden As Quatero.Controls.EvrovanButton
     Friend WithEvents lblDatum As System.Windows.Forms.Label
-    Friend WithEvents txtKundenNr As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtBestellVorgang As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtProjektVorgang As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtRegieVorgang As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtKundenNr As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtBestellVorgang As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtProjektVorgang As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtRegieVorgang As Quatero.Controls.EvrovanTextBox
     Friend WithEvents lblKundenNr As System.Windows.Forms.Label
-    Friend WithEvents cmdSpeichern As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents txtID As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents cmdSpeichern As Quatero.Controls.EvrovanButton
+    Friend WithEvents txtID As Quatero.Controls.EvrovanTextBox
     Friend WithEvents lblUnsereNachricht As System.Windows.Forms.Label
     Friend WithEvents lblIhreNachricht As System.Windows.Forms.Label
-    Friend WithEvents cmdVorschau As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents cmdFunktionen As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents cmdBearbeiten As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents cmdVorschau As Quatero.Controls.EvrovanButton
+    Friend WithEvents cmdFunktionen As Quatero.Controls.EvrovanButton
+    Friend WithEvents cmdBearbeiten As Quatero.Controls.EvrovanButton
     Friend WithEvents lblRegie As System.Windows.Forms.Label
     Friend WithEvents lblID As System.Windows.Forms.Label
     Friend WithEvents lblProjekt As System.Windows.Forms.Label
     Friend WithEvents lblBestell As System.Windows.Forms.Label
-    Friend WithEvents evrovan As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents EvrovanComboVorlagen As Belletra.Basis.Controls.BelletraComboBox
+    Friend WithEvents evrovan As Quatero.Controls.EvrovanButton
+    Friend WithEvents EvrovanComboVorlagen As Quatero.Controls.EvrovanComboBox
 End Class

@@ -1,5 +1,5 @@
 Partial Class frmKurzBrief
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
     'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
@@ -7,102 +7,102 @@ Partial Class frmKurzBrief
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim BelletraDataGridViewDefaultColumn5 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn6 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn7 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn8 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn9 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn10 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn11 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn12 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn13 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn14 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn15 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn16 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn17 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn18 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn5 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn6 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn7 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn8 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn9 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn10 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn11 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn12 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn13 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn14 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn15 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn16 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn17 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn18 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmKurzBrief))
         Me.GBoxEditor = New System.Windows.Forms.GroupBox()
         Me.lblzoom = New System.Windows.Forms.Label()
         Me.Zoom = New System.Windows.Forms.TrackBar()
-        Me.cmdSignatur = New Belletra.Basis.Controls.BelletraButton()
+        Me.cmdSignatur = New Quatero.Controls.EvrovanButton()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.CBSignatur = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.CBSignatur = New Quatero.Controls.EvrovanComboBox()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.cmdVorlage = New Belletra.Basis.Controls.BelletraButton()
-        Me.ComboBoxVorlage = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.SubFormHolderKurzBrief = New Belletra.Basis.Controls.SubFormHolder()
+        Me.cmdVorlage = New Quatero.Controls.EvrovanButton()
+        Me.ComboBoxVorlage = New Quatero.Controls.EvrovanComboBox()
+        Me.SubFormHolderKurzBrief = New Quatero.Controls.SubFormHolder()
         Me.GBoxAdr = New System.Windows.Forms.GroupBox()
-        Me.txtGruppe = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.CBGruppe = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.SBGrid = New Belletra.Basis.Controls.BelletraDataGridView()
-        Me.txteMail = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtGruppe = New Quatero.Controls.EvrovanTextBox()
+        Me.CBGruppe = New Quatero.Controls.EvrovanComboBox()
+        Me.SBGrid = New Quatero.Controls.EvrovanDataGridView()
+        Me.txteMail = New Quatero.Controls.EvrovanTextBox()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.AdrHeaderLabel = New System.Windows.Forms.Label()
-        Me.txtTel = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtTel = New Quatero.Controls.EvrovanTextBox()
         Me.lblTel = New System.Windows.Forms.Label()
-        Me.txtFax = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtFax = New Quatero.Controls.EvrovanTextBox()
         Me.lblFax = New System.Windows.Forms.Label()
         Me.lblID = New System.Windows.Forms.Label()
         Me.lblProjekt = New System.Windows.Forms.Label()
         Me.lblBestell = New System.Windows.Forms.Label()
         Me.lblRegie = New System.Windows.Forms.Label()
-        Me.txtID = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtID = New Quatero.Controls.EvrovanTextBox()
         Me.lblKundenNr = New System.Windows.Forms.Label()
-        Me.txtBestellVorgang = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtProjektVorgang = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtRegieVorgang = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtKundenNr = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtzuHänden = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.cmdAdrSuchen = New Belletra.Basis.Controls.BelletraButton()
+        Me.txtBestellVorgang = New Quatero.Controls.EvrovanTextBox()
+        Me.txtProjektVorgang = New Quatero.Controls.EvrovanTextBox()
+        Me.txtRegieVorgang = New Quatero.Controls.EvrovanTextBox()
+        Me.txtKundenNr = New Quatero.Controls.EvrovanTextBox()
+        Me.txtzuHänden = New Quatero.Controls.EvrovanTextBox()
+        Me.cmdAdrSuchen = New Quatero.Controls.EvrovanButton()
         Me.lblzuHänden = New System.Windows.Forms.Label()
-        Me.txtLand = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtOrt = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtLand = New Quatero.Controls.EvrovanTextBox()
+        Me.txtOrt = New Quatero.Controls.EvrovanTextBox()
         Me.lblOrt = New System.Windows.Forms.Label()
-        Me.txtPLZ = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtPLZ = New Quatero.Controls.EvrovanTextBox()
         Me.lblPLZ = New System.Windows.Forms.Label()
-        Me.txtStraße = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtStraße = New Quatero.Controls.EvrovanTextBox()
         Me.lblStraße = New System.Windows.Forms.Label()
-        Me.txtName2 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtName2 = New Quatero.Controls.EvrovanTextBox()
         Me.lblName2 = New System.Windows.Forms.Label()
-        Me.txtName1 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtName1 = New Quatero.Controls.EvrovanTextBox()
         Me.lblName1 = New System.Windows.Forms.Label()
         Me.lblAnrede = New System.Windows.Forms.Label()
-        Me.txtAnrede = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtUserID = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtAnrede = New Quatero.Controls.EvrovanTextBox()
+        Me.txtUserID = New Quatero.Controls.EvrovanTextBox()
         Me.GBoxZ = New System.Windows.Forms.GroupBox()
         Me.Button2 = New System.Windows.Forms.Button()
-        Me.CBSachbearbeiter = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.txtDatum = New Belletra.Basis.Controls.BelletraMaskedTextBox()
-        Me.txtIhreNachricht = New Belletra.Basis.Controls.BelletraMaskedTextBox()
-        Me.txtUnsereNachricht = New Belletra.Basis.Controls.BelletraMaskedTextBox()
+        Me.CBSachbearbeiter = New Quatero.Controls.EvrovanComboBox()
+        Me.txtDatum = New Quatero.Controls.EvrovanMaskedTextBox()
+        Me.txtIhreNachricht = New Quatero.Controls.EvrovanMaskedTextBox()
+        Me.txtUnsereNachricht = New Quatero.Controls.EvrovanMaskedTextBox()
         Me.ZoomHeaderLabel = New System.Windows.Forms.Label()
         Me.lblUnsereNachricht = New System.Windows.Forms.Label()
         Me.lblIhreNachricht = New System.Windows.Forms.Label()
         Me.lblDatum = New System.Windows.Forms.Label()
-        Me.txtSachbearbeiter = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.cmdAusblenden2 = New Belletra.Basis.Controls.BelletraButton()
-        Me.txtIZeichen = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtUZeichen = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtSachbearbeiter = New Quatero.Controls.EvrovanTextBox()
+        Me.cmdAusblenden2 = New Quatero.Controls.EvrovanButton()
+        Me.txtIZeichen = New Quatero.Controls.EvrovanTextBox()
+        Me.txtUZeichen = New Quatero.Controls.EvrovanTextBox()
         Me.lblUnserZeichen = New System.Windows.Forms.Label()
         Me.lblIhrZeichen = New System.Windows.Forms.Label()
         Me.lblSachbearbeiter = New System.Windows.Forms.Label()
         Me.lblBetreff = New System.Windows.Forms.Label()
-        Me.txtBetreff = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.evrovan = New Belletra.Basis.Controls.BelletraButton()
-        Me.EvrovanComboVorlagen = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.cmdFunktionen = New Belletra.Basis.Controls.BelletraButton()
-        Me.cmdVorschau = New Belletra.Basis.Controls.BelletraButton()
-        Me.cmdSpeichern = New Belletra.Basis.Controls.BelletraButton()
-        Me.cmdBearbeiten = New Belletra.Basis.Controls.BelletraButton()
-        Me.cmdAusblenden = New Belletra.Basis.Controls.BelletraButton()
-        Me.cmdDrucken = New Belletra.Basis.Controls.BelletraButton()
+        Me.txtBetreff = New Quatero.Controls.EvrovanTextBox()
+        Me.evrovan = New Quatero.Controls.EvrovanButton()
+        Me.EvrovanComboVorlagen = New Quatero.Controls.EvrovanComboBox()
+        Me.cmdFunktionen = New Quatero.Controls.EvrovanButton()
+        Me.cmdVorschau = New Quatero.Controls.EvrovanButton()
+        Me.cmdSpeichern = New Quatero.Controls.EvrovanButton()
+        Me.cmdBearbeiten = New Quatero.Controls.EvrovanButton()
+        Me.cmdAusblenden = New Quatero.Controls.EvrovanButton()
+        Me.cmdDrucken = New Quatero.Controls.EvrovanButton()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.bsSB = New System.Windows.Forms.BindingSource(Me.components)
         Me.Button1 = New System.Windows.Forms.Button()
-        Me.EvrovanButton1 = New Belletra.Basis.Controls.BelletraButton()
+        Me.EvrovanButton1 = New Quatero.Controls.EvrovanButton()
         Me.cmdEditBriefVorlage = New System.Windows.Forms.Button()
-        Me.cmbVorlage = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbVorlage = New Quatero.Controls.EvrovanComboBox()
         Me.GBoxEditor.SuspendLayout()
         CType(Me.Zoom, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GBoxAdr.SuspendLayout()
@@ -178,9 +178,9 @@ Partial Class frmKurzBrief
         Me.cmdSignatur.Belletra_BorderRadius = 0
         Me.cmdSignatur.Belletra_BorderSize = 1
         Me.cmdSignatur.Belletra_UseCustomFlatDesign = False
-        Me.cmdSignatur.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.cmdSignatur.BelletraClickOnEnter = False
-        Me.cmdSignatur.BelletraImageKey = Nothing
+        Me.cmdSignatur.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.cmdSignatur.EvrovanClickOnEnter = False
+        Me.cmdSignatur.EvrovanImageKey = Nothing
         '
         'Label2
         '
@@ -232,9 +232,9 @@ Partial Class frmKurzBrief
         Me.cmdVorlage.Belletra_BorderRadius = 0
         Me.cmdVorlage.Belletra_BorderSize = 1
         Me.cmdVorlage.Belletra_UseCustomFlatDesign = False
-        Me.cmdVorlage.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.cmdVorlage.BelletraClickOnEnter = False
-        Me.cmdVorlage.BelletraImageKey = Nothing
+        Me.cmdVorlage.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.cmdVorlage.EvrovanClickOnEnter = False
+        Me.cmdVorlage.EvrovanImageKey = Nothing
         '
         'ComboBoxVorlage
         '
@@ -314,16 +314,16 @@ Partial Class frmKurzBrief
         Me.txtGruppe.ReadOnly = True
         Me.txtGruppe.Size = New System.Drawing.Size(73, 20)
         Me.txtGruppe.TabIndex = 741
-        Me.txtGruppe.BelletraDataBoundProzentBox = False
-        Me.txtGruppe.BelletraFormatEnabled = False
-        Me.txtGruppe.BelletraFormatString = "#,##0.00"
-        Me.txtGruppe.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.CurrencyFormat
-        Me.txtGruppe.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtGruppe.BelletraOnFocusTextSelected = False
-        Me.txtGruppe.BelletraProzentAusgabeAktivieren = False
-        Me.txtGruppe.BelletraProzentText = "0,00000"
-        Me.txtGruppe.BelletraSetDefaultValue = True
-        Me.txtGruppe.BelletraWinContextMenuEnabled = True
+        Me.txtGruppe.EvrovanDataBoundProzentBox = False
+        Me.txtGruppe.EvrovanFormatEnabled = False
+        Me.txtGruppe.EvrovanFormatString = "#,##0.00"
+        Me.txtGruppe.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtGruppe.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtGruppe.EvrovanOnFocusTextSelected = False
+        Me.txtGruppe.EvrovanProzentAusgabeAktivieren = False
+        Me.txtGruppe.EvrovanProzentText = "0,00000"
+        Me.txtGruppe.EvrovanSetDefaultValue = True
+        Me.txtGruppe.EvrovanWinContextMenuEnabled = True
         '
         'CBGruppe
         '
@@ -351,7 +351,7 @@ Partial Class frmKurzBrief
         Me.SBGrid.ShowCellToolTips = False
         Me.SBGrid.Size = New System.Drawing.Size(292, 178)
         Me.SBGrid.TabIndex = 737
-        Me.SBGrid.BelletraDGVColsNotInvisible = Nothing
+        Me.SBGrid.EvrovanDGVColsNotInvisible = Nothing
         BelletraDataGridViewDefaultColumn5.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn5.Name = "ID"
         BelletraDataGridViewDefaultColumn5.Visible = False
@@ -394,24 +394,24 @@ Partial Class frmKurzBrief
         BelletraDataGridViewDefaultColumn18.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn18.Name = "eMail"
         BelletraDataGridViewDefaultColumn18.Visible = False
-        Me.SBGrid.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
-        Me.SBGrid.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
-        Me.SBGrid.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn7)
-        Me.SBGrid.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn8)
-        Me.SBGrid.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn9)
-        Me.SBGrid.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn10)
-        Me.SBGrid.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn11)
-        Me.SBGrid.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn12)
-        Me.SBGrid.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn13)
-        Me.SBGrid.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn14)
-        Me.SBGrid.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn15)
-        Me.SBGrid.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn16)
-        Me.SBGrid.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn17)
-        Me.SBGrid.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn18)
-        Me.SBGrid.BelletraDGVEditColumns = Nothing
-        Me.SBGrid.BelletraDGVRegistryKey = ""
-        Me.SBGrid.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.Desktop
-        Me.SBGrid.BelletraDGVStyle = True
+        Me.SBGrid.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
+        Me.SBGrid.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
+        Me.SBGrid.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn7)
+        Me.SBGrid.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn8)
+        Me.SBGrid.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn9)
+        Me.SBGrid.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn10)
+        Me.SBGrid.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn11)
+        Me.SBGrid.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn12)
+        Me.SBGrid.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn13)
+        Me.SBGrid.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn14)
+        Me.SBGrid.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn15)
+        Me.SBGrid.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn16)
+        Me.SBGrid.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn17)
+        Me.SBGrid.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn18)
+        Me.SBGrid.EvrovanDGVEditColumns = Nothing
+        Me.SBGrid.EvrovanDGVRegistryKey = ""
+        Me.SBGrid.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Desktop
+        Me.SBGrid.EvrovanDGVStyle = True
         Me.SBGrid.Visible = False
         '
         'txteMail
@@ -422,16 +422,16 @@ Partial Class frmKurzBrief
         Me.txteMail.ReadOnly = True
         Me.txteMail.Size = New System.Drawing.Size(268, 20)
         Me.txteMail.TabIndex = 12
-        Me.txteMail.BelletraDataBoundProzentBox = False
-        Me.txteMail.BelletraFormatEnabled = False
-        Me.txteMail.BelletraFormatString = "#,##0.00"
-        Me.txteMail.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.CurrencyFormat
-        Me.txteMail.BelletraOnFocusCursorOnTextEnd = False
-        Me.txteMail.BelletraOnFocusTextSelected = False
-        Me.txteMail.BelletraProzentAusgabeAktivieren = False
-        Me.txteMail.BelletraProzentText = "0,00000"
-        Me.txteMail.BelletraSetDefaultValue = True
-        Me.txteMail.BelletraWinContextMenuEnabled = True
+        Me.txteMail.EvrovanDataBoundProzentBox = False
+        Me.txteMail.EvrovanFormatEnabled = False
+        Me.txteMail.EvrovanFormatString = "#,##0.00"
+        Me.txteMail.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txteMail.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txteMail.EvrovanOnFocusTextSelected = False
+        Me.txteMail.EvrovanProzentAusgabeAktivieren = False
+        Me.txteMail.EvrovanProzentText = "0,00000"
+        Me.txteMail.EvrovanSetDefaultValue = True
+        Me.txteMail.EvrovanWinContextMenuEnabled = True
         '
         'Label3
         '
@@ -462,16 +462,16 @@ Partial Class frmKurzBrief
         Me.txtTel.ReadOnly = True
         Me.txtTel.Size = New System.Drawing.Size(100, 20)
         Me.txtTel.TabIndex = 10
-        Me.txtTel.BelletraDataBoundProzentBox = False
-        Me.txtTel.BelletraFormatEnabled = False
-        Me.txtTel.BelletraFormatString = "#,##0.00"
-        Me.txtTel.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.CurrencyFormat
-        Me.txtTel.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtTel.BelletraOnFocusTextSelected = False
-        Me.txtTel.BelletraProzentAusgabeAktivieren = False
-        Me.txtTel.BelletraProzentText = "0,00000"
-        Me.txtTel.BelletraSetDefaultValue = True
-        Me.txtTel.BelletraWinContextMenuEnabled = True
+        Me.txtTel.EvrovanDataBoundProzentBox = False
+        Me.txtTel.EvrovanFormatEnabled = False
+        Me.txtTel.EvrovanFormatString = "#,##0.00"
+        Me.txtTel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtTel.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtTel.EvrovanOnFocusTextSelected = False
+        Me.txtTel.EvrovanProzentAusgabeAktivieren = False
+        Me.txtTel.EvrovanProzentText = "0,00000"
+        Me.txtTel.EvrovanSetDefaultValue = True
+        Me.txtTel.EvrovanWinContextMenuEnabled = True
         '
         'lblTel
         '
@@ -491,16 +491,16 @@ Partial Class frmKurzBrief
         Me.txtFax.ReadOnly = True
         Me.txtFax.Size = New System.Drawing.Size(136, 20)
         Me.txtFax.TabIndex = 11
-        Me.txtFax.BelletraDataBoundProzentBox = False
-        Me.txtFax.BelletraFormatEnabled = False
-        Me.txtFax.BelletraFormatString = "#,##0.00"
-        Me.txtFax.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.CurrencyFormat
-        Me.txtFax.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtFax.BelletraOnFocusTextSelected = False
-        Me.txtFax.BelletraProzentAusgabeAktivieren = False
-        Me.txtFax.BelletraProzentText = "0,00000"
-        Me.txtFax.BelletraSetDefaultValue = True
-        Me.txtFax.BelletraWinContextMenuEnabled = True
+        Me.txtFax.EvrovanDataBoundProzentBox = False
+        Me.txtFax.EvrovanFormatEnabled = False
+        Me.txtFax.EvrovanFormatString = "#,##0.00"
+        Me.txtFax.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtFax.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtFax.EvrovanOnFocusTextSelected = False
+        Me.txtFax.EvrovanProzentAusgabeAktivieren = False
+        Me.txtFax.EvrovanProzentText = "0,00000"
+        Me.txtFax.EvrovanSetDefaultValue = True
+        Me.txtFax.EvrovanWinContextMenuEnabled = True
         '
         'lblFax
         '
@@ -563,16 +563,16 @@ Partial Class frmKurzBrief
         Me.txtID.Size = New System.Drawing.Size(74, 20)
         Me.txtID.TabIndex = 730
         Me.txtID.TabStop = False
-        Me.txtID.BelletraDataBoundProzentBox = False
-        Me.txtID.BelletraFormatEnabled = False
-        Me.txtID.BelletraFormatString = "#,##0.00"
-        Me.txtID.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.CurrencyFormat
-        Me.txtID.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtID.BelletraOnFocusTextSelected = False
-        Me.txtID.BelletraProzentAusgabeAktivieren = False
-        Me.txtID.BelletraProzentText = "0,00000"
-        Me.txtID.BelletraSetDefaultValue = True
-        Me.txtID.BelletraWinContextMenuEnabled = True
+        Me.txtID.EvrovanDataBoundProzentBox = False
+        Me.txtID.EvrovanFormatEnabled = False
+        Me.txtID.EvrovanFormatString = "#,##0.00"
+        Me.txtID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtID.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtID.EvrovanOnFocusTextSelected = False
+        Me.txtID.EvrovanProzentAusgabeAktivieren = False
+        Me.txtID.EvrovanProzentText = "0,00000"
+        Me.txtID.EvrovanSetDefaultValue = True
+        Me.txtID.EvrovanWinContextMenuEnabled = True
         '
         'lblKundenNr
         '
@@ -593,16 +593,16 @@ Partial Class frmKurzBrief
         Me.txtBestellVorgang.Size = New System.Drawing.Size(74, 20)
         Me.txtBestellVorgang.TabIndex = 18
         Me.txtBestellVorgang.TabStop = False
-        Me.txtBestellVorgang.BelletraDataBoundProzentBox = False
-        Me.txtBestellVorgang.BelletraFormatEnabled = False
-        Me.txtBestellVorgang.BelletraFormatString = "#,##0.00"
-        Me.txtBestellVorgang.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.CurrencyFormat
-        Me.txtBestellVorgang.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtBestellVorgang.BelletraOnFocusTextSelected = False
-        Me.txtBestellVorgang.BelletraProzentAusgabeAktivieren = False
-        Me.txtBestellVorgang.BelletraProzentText = "0,00000"
-        Me.txtBestellVorgang.BelletraSetDefaultValue = True
-        Me.txtBestellVorgang.BelletraWinContextMenuEnabled = True
+        Me.txtBestellVorgang.EvrovanDataBoundProzentBox = False
+        Me.txtBestellVorgang.EvrovanFormatEnabled = False
+        Me.txtBestellVorgang.EvrovanFormatString = "#,##0.00"
+        Me.txtBestellVorgang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtBestellVorgang.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtBestellVorgang.EvrovanOnFocusTextSelected = False
+        Me.txtBestellVorgang.EvrovanProzentAusgabeAktivieren = False
+        Me.txtBestellVorgang.EvrovanProzentText = "0,00000"
+        Me.txtBestellVorgang.EvrovanSetDefaultValue = True
+        Me.txtBestellVorgang.EvrovanWinContextMenuEnabled = True
         Me.txtBestellVorgang.Visible = False
         '
         'txtProjektVorgang
@@ -615,16 +615,16 @@ Partial Class frmKurzBrief
         Me.txtProjektVorgang.Size = New System.Drawing.Size(74, 20)
         Me.txtProjektVorgang.TabIndex = 19
         Me.txtProjektVorgang.TabStop = False
-        Me.txtProjektVorgang.BelletraDataBoundProzentBox = False
-        Me.txtProjektVorgang.BelletraFormatEnabled = False
-        Me.txtProjektVorgang.BelletraFormatString = "#,##0.00"
-        Me.txtProjektVorgang.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.CurrencyFormat
-        Me.txtProjektVorgang.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtProjektVorgang.BelletraOnFocusTextSelected = False
-        Me.txtProjektVorgang.BelletraProzentAusgabeAktivieren = False
-        Me.txtProjektVorgang.BelletraProzentText = "0,00000"
-        Me.txtProjektVorgang.BelletraSetDefaultValue = True
-        Me.txtProjektVorgang.BelletraWinContextMenuEnabled = True
+        Me.txtProjektVorgang.EvrovanDataBoundProzentBox = False
+        Me.txtProjektVorgang.EvrovanFormatEnabled = False
+        Me.txtProjektVorgang.EvrovanFormatString = "#,##0.00"
+        Me.txtProjektVorgang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtProjektVorgang.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtProjektVorgang.EvrovanOnFocusTextSelected = False
+        Me.txtProjektVorgang.EvrovanProzentAusgabeAktivieren = False
+        Me.txtProjektVorgang.EvrovanProzentText = "0,00000"
+        Me.txtProjektVorgang.EvrovanSetDefaultValue = True
+        Me.txtProjektVorgang.EvrovanWinContextMenuEnabled = True
         Me.txtProjektVorgang.Visible = False
         '
         'txtRegieVorgang
@@ -637,16 +637,16 @@ Partial Class frmKurzBrief
         Me.txtRegieVorgang.Size = New System.Drawing.Size(74, 20)
         Me.txtRegieVorgang.TabIndex = 17
         Me.txtRegieVorgang.TabStop = False
-        Me.txtRegieVorgang.BelletraDataBoundProzentBox = False
-        Me.txtRegieVorgang.BelletraFormatEnabled = False
-        Me.txtRegieVorgang.BelletraFormatString = "#,##0.00"
-        Me.txtRegieVorgang.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.CurrencyFormat
-        Me.txtRegieVorgang.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtRegieVorgang.BelletraOnFocusTextSelected = False
-        Me.txtRegieVorgang.BelletraProzentAusgabeAktivieren = False
-        Me.txtRegieVorgang.BelletraProzentText = "0,00000"
-        Me.txtRegieVorgang.BelletraSetDefaultValue = True
-        Me.txtRegieVorgang.BelletraWinContextMenuEnabled = True
+        Me.txtRegieVorgang.EvrovanDataBoundProzentBox = False
+        Me.txtRegieVorgang.EvrovanFormatEnabled = False
+        Me.txtRegieVorgang.EvrovanFormatString = "#,##0.00"
+        Me.txtRegieVorgang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtRegieVorgang.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtRegieVorgang.EvrovanOnFocusTextSelected = False
+        Me.txtRegieVorgang.EvrovanProzentAusgabeAktivieren = False
+        Me.txtRegieVorgang.EvrovanProzentText = "0,00000"
+        Me.txtRegieVorgang.EvrovanSetDefaultValue = True
+        Me.txtRegieVorgang.EvrovanWinContextMenuEnabled = True
         Me.txtRegieVorgang.Visible = False
         '
         'txtKundenNr
@@ -657,16 +657,16 @@ Partial Class frmKurzBrief
         Me.txtKundenNr.ReadOnly = True
         Me.txtKundenNr.Size = New System.Drawing.Size(76, 20)
         Me.txtKundenNr.TabIndex = 2
-        Me.txtKundenNr.BelletraDataBoundProzentBox = False
-        Me.txtKundenNr.BelletraFormatEnabled = False
-        Me.txtKundenNr.BelletraFormatString = "#,##0.00"
-        Me.txtKundenNr.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.CurrencyFormat
-        Me.txtKundenNr.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtKundenNr.BelletraOnFocusTextSelected = False
-        Me.txtKundenNr.BelletraProzentAusgabeAktivieren = False
-        Me.txtKundenNr.BelletraProzentText = "0,00000"
-        Me.txtKundenNr.BelletraSetDefaultValue = True
-        Me.txtKundenNr.BelletraWinContextMenuEnabled = True
+        Me.txtKundenNr.EvrovanDataBoundProzentBox = False
+        Me.txtKundenNr.EvrovanFormatEnabled = False
+        Me.txtKundenNr.EvrovanFormatString = "#,##0.00"
+        Me.txtKundenNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtKundenNr.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtKundenNr.EvrovanOnFocusTextSelected = False
+        Me.txtKundenNr.EvrovanProzentAusgabeAktivieren = False
+        Me.txtKundenNr.EvrovanProzentText = "0,00000"
+        Me.txtKundenNr.EvrovanSetDefaultValue = True
+        Me.txtKundenNr.EvrovanWinContextMenuEnabled = True
         '
         'txtzuHänden
         '
@@ -676,16 +676,16 @@ Partial Class frmKurzBrief
         Me.txtzuHänden.ReadOnly = True
         Me.txtzuHänden.Size = New System.Drawing.Size(268, 20)
         Me.txtzuHänden.TabIndex = 5
-        Me.txtzuHänden.BelletraDataBoundProzentBox = False
-        Me.txtzuHänden.BelletraFormatEnabled = False
-        Me.txtzuHänden.BelletraFormatString = "#,##0.00"
-        Me.txtzuHänden.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.CurrencyFormat
-        Me.txtzuHänden.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtzuHänden.BelletraOnFocusTextSelected = False
-        Me.txtzuHänden.BelletraProzentAusgabeAktivieren = False
-        Me.txtzuHänden.BelletraProzentText = "0,00000"
-        Me.txtzuHänden.BelletraSetDefaultValue = True
-        Me.txtzuHänden.BelletraWinContextMenuEnabled = True
+        Me.txtzuHänden.EvrovanDataBoundProzentBox = False
+        Me.txtzuHänden.EvrovanFormatEnabled = False
+        Me.txtzuHänden.EvrovanFormatString = "#,##0.00"
+        Me.txtzuHänden.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtzuHänden.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtzuHänden.EvrovanOnFocusTextSelected = False
+        Me.txtzuHänden.EvrovanProzentAusgabeAktivieren = False
+        Me.txtzuHänden.EvrovanProzentText = "0,00000"
+        Me.txtzuHänden.EvrovanSetDefaultValue = True
+        Me.txtzuHänden.EvrovanWinContextMenuEnabled = True
         '
         'cmdAdrSuchen
         '
@@ -707,9 +707,9 @@ Partial Class frmKurzBrief
         Me.cmdAdrSuchen.Belletra_BorderRadius = 0
         Me.cmdAdrSuchen.Belletra_BorderSize = 1
         Me.cmdAdrSuchen.Belletra_UseCustomFlatDesign = False
-        Me.cmdAdrSuchen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.cmdAdrSuchen.BelletraClickOnEnter = False
-        Me.cmdAdrSuchen.BelletraImageKey = Nothing
+        Me.cmdAdrSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.cmdAdrSuchen.EvrovanClickOnEnter = False
+        Me.cmdAdrSuchen.EvrovanImageKey = Nothing
         '
         'lblzuHänden
         '
@@ -729,16 +729,16 @@ Partial Class frmKurzBrief
         Me.txtLand.ReadOnly = True
         Me.txtLand.Size = New System.Drawing.Size(26, 20)
         Me.txtLand.TabIndex = 7
-        Me.txtLand.BelletraDataBoundProzentBox = False
-        Me.txtLand.BelletraFormatEnabled = False
-        Me.txtLand.BelletraFormatString = "#,##0.00"
-        Me.txtLand.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.CurrencyFormat
-        Me.txtLand.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtLand.BelletraOnFocusTextSelected = False
-        Me.txtLand.BelletraProzentAusgabeAktivieren = False
-        Me.txtLand.BelletraProzentText = "0,00000"
-        Me.txtLand.BelletraSetDefaultValue = True
-        Me.txtLand.BelletraWinContextMenuEnabled = True
+        Me.txtLand.EvrovanDataBoundProzentBox = False
+        Me.txtLand.EvrovanFormatEnabled = False
+        Me.txtLand.EvrovanFormatString = "#,##0.00"
+        Me.txtLand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtLand.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtLand.EvrovanOnFocusTextSelected = False
+        Me.txtLand.EvrovanProzentAusgabeAktivieren = False
+        Me.txtLand.EvrovanProzentText = "0,00000"
+        Me.txtLand.EvrovanSetDefaultValue = True
+        Me.txtLand.EvrovanWinContextMenuEnabled = True
         '
         'txtOrt
         '
@@ -748,16 +748,16 @@ Partial Class frmKurzBrief
         Me.txtOrt.ReadOnly = True
         Me.txtOrt.Size = New System.Drawing.Size(136, 20)
         Me.txtOrt.TabIndex = 9
-        Me.txtOrt.BelletraDataBoundProzentBox = False
-        Me.txtOrt.BelletraFormatEnabled = False
-        Me.txtOrt.BelletraFormatString = "#,##0.00"
-        Me.txtOrt.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.CurrencyFormat
-        Me.txtOrt.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtOrt.BelletraOnFocusTextSelected = False
-        Me.txtOrt.BelletraProzentAusgabeAktivieren = False
-        Me.txtOrt.BelletraProzentText = "0,00000"
-        Me.txtOrt.BelletraSetDefaultValue = True
-        Me.txtOrt.BelletraWinContextMenuEnabled = True
+        Me.txtOrt.EvrovanDataBoundProzentBox = False
+        Me.txtOrt.EvrovanFormatEnabled = False
+        Me.txtOrt.EvrovanFormatString = "#,##0.00"
+        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtOrt.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtOrt.EvrovanOnFocusTextSelected = False
+        Me.txtOrt.EvrovanProzentAusgabeAktivieren = False
+        Me.txtOrt.EvrovanProzentText = "0,00000"
+        Me.txtOrt.EvrovanSetDefaultValue = True
+        Me.txtOrt.EvrovanWinContextMenuEnabled = True
         '
         'lblOrt
         '
@@ -777,16 +777,16 @@ Partial Class frmKurzBrief
         Me.txtPLZ.ReadOnly = True
         Me.txtPLZ.Size = New System.Drawing.Size(65, 20)
         Me.txtPLZ.TabIndex = 8
-        Me.txtPLZ.BelletraDataBoundProzentBox = False
-        Me.txtPLZ.BelletraFormatEnabled = False
-        Me.txtPLZ.BelletraFormatString = "#,##0.00"
-        Me.txtPLZ.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.CurrencyFormat
-        Me.txtPLZ.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtPLZ.BelletraOnFocusTextSelected = False
-        Me.txtPLZ.BelletraProzentAusgabeAktivieren = False
-        Me.txtPLZ.BelletraProzentText = "0,00000"
-        Me.txtPLZ.BelletraSetDefaultValue = True
-        Me.txtPLZ.BelletraWinContextMenuEnabled = True
+        Me.txtPLZ.EvrovanDataBoundProzentBox = False
+        Me.txtPLZ.EvrovanFormatEnabled = False
+        Me.txtPLZ.EvrovanFormatString = "#,##0.00"
+        Me.txtPLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtPLZ.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtPLZ.EvrovanOnFocusTextSelected = False
+        Me.txtPLZ.EvrovanProzentAusgabeAktivieren = False
+        Me.txtPLZ.EvrovanProzentText = "0,00000"
+        Me.txtPLZ.EvrovanSetDefaultValue = True
+        Me.txtPLZ.EvrovanWinContextMenuEnabled = True
         '
         'lblPLZ
         '
@@ -806,16 +806,16 @@ Partial Class frmKurzBrief
         Me.txtStraße.ReadOnly = True
         Me.txtStraße.Size = New System.Drawing.Size(268, 20)
         Me.txtStraße.TabIndex = 6
-        Me.txtStraße.BelletraDataBoundProzentBox = False
-        Me.txtStraße.BelletraFormatEnabled = False
-        Me.txtStraße.BelletraFormatString = "#,##0.00"
-        Me.txtStraße.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.CurrencyFormat
-        Me.txtStraße.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtStraße.BelletraOnFocusTextSelected = False
-        Me.txtStraße.BelletraProzentAusgabeAktivieren = False
-        Me.txtStraße.BelletraProzentText = "0,00000"
-        Me.txtStraße.BelletraSetDefaultValue = True
-        Me.txtStraße.BelletraWinContextMenuEnabled = True
+        Me.txtStraße.EvrovanDataBoundProzentBox = False
+        Me.txtStraße.EvrovanFormatEnabled = False
+        Me.txtStraße.EvrovanFormatString = "#,##0.00"
+        Me.txtStraße.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtStraße.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtStraße.EvrovanOnFocusTextSelected = False
+        Me.txtStraße.EvrovanProzentAusgabeAktivieren = False
+        Me.txtStraße.EvrovanProzentText = "0,00000"
+        Me.txtStraße.EvrovanSetDefaultValue = True
+        Me.txtStraße.EvrovanWinContextMenuEnabled = True
         '
         'lblStraße
         '
@@ -835,16 +835,16 @@ Partial Class frmKurzBrief
         Me.txtName2.ReadOnly = True
         Me.txtName2.Size = New System.Drawing.Size(268, 20)
         Me.txtName2.TabIndex = 4
-        Me.txtName2.BelletraDataBoundProzentBox = False
-        Me.txtName2.BelletraFormatEnabled = False
-        Me.txtName2.BelletraFormatString = "#,##0.00"
-        Me.txtName2.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.CurrencyFormat
-        Me.txtName2.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtName2.BelletraOnFocusTextSelected = False
-        Me.txtName2.BelletraProzentAusgabeAktivieren = False
-        Me.txtName2.BelletraProzentText = "0,00000"
-        Me.txtName2.BelletraSetDefaultValue = True
-        Me.txtName2.BelletraWinContextMenuEnabled = True
+        Me.txtName2.EvrovanDataBoundProzentBox = False
+        Me.txtName2.EvrovanFormatEnabled = False
+        Me.txtName2.EvrovanFormatString = "#,##0.00"
+        Me.txtName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtName2.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtName2.EvrovanOnFocusTextSelected = False
+        Me.txtName2.EvrovanProzentAusgabeAktivieren = False
+        Me.txtName2.EvrovanProzentText = "0,00000"
+        Me.txtName2.EvrovanSetDefaultValue = True
+        Me.txtName2.EvrovanWinContextMenuEnabled = True
         '
         'lblName2
         '
@@ -864,16 +864,16 @@ Partial Class frmKurzBrief
         Me.txtName1.ReadOnly = True
         Me.txtName1.Size = New System.Drawing.Size(268, 20)
         Me.txtName1.TabIndex = 3
-        Me.txtName1.BelletraDataBoundProzentBox = False
-        Me.txtName1.BelletraFormatEnabled = False
-        Me.txtName1.BelletraFormatString = "#,##0.00"
-        Me.txtName1.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.CurrencyFormat
-        Me.txtName1.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtName1.BelletraOnFocusTextSelected = False
-        Me.txtName1.BelletraProzentAusgabeAktivieren = False
-        Me.txtName1.BelletraProzentText = "0,00000"
-        Me.txtName1.BelletraSetDefaultValue = True
-        Me.txtName1.BelletraWinContextMenuEnabled = True
+        Me.txtName1.EvrovanDataBoundProzentBox = False
+        Me.txtName1.EvrovanFormatEnabled = False
+        Me.txtName1.EvrovanFormatString = "#,##0.00"
+        Me.txtName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtName1.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtName1.EvrovanOnFocusTextSelected = False
+        Me.txtName1.EvrovanProzentAusgabeAktivieren = False
+        Me.txtName1.EvrovanProzentText = "0,00000"
+        Me.txtName1.EvrovanSetDefaultValue = True
+        Me.txtName1.EvrovanWinContextMenuEnabled = True
         '
         'lblName1
         '
@@ -903,16 +903,16 @@ Partial Class frmKurzBrief
         Me.txtAnrede.ReadOnly = True
         Me.txtAnrede.Size = New System.Drawing.Size(97, 20)
         Me.txtAnrede.TabIndex = 1
-        Me.txtAnrede.BelletraDataBoundProzentBox = False
-        Me.txtAnrede.BelletraFormatEnabled = False
-        Me.txtAnrede.BelletraFormatString = "#,##0.00"
-        Me.txtAnrede.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.CurrencyFormat
-        Me.txtAnrede.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtAnrede.BelletraOnFocusTextSelected = False
-        Me.txtAnrede.BelletraProzentAusgabeAktivieren = False
-        Me.txtAnrede.BelletraProzentText = "0,00000"
-        Me.txtAnrede.BelletraSetDefaultValue = True
-        Me.txtAnrede.BelletraWinContextMenuEnabled = True
+        Me.txtAnrede.EvrovanDataBoundProzentBox = False
+        Me.txtAnrede.EvrovanFormatEnabled = False
+        Me.txtAnrede.EvrovanFormatString = "#,##0.00"
+        Me.txtAnrede.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtAnrede.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtAnrede.EvrovanOnFocusTextSelected = False
+        Me.txtAnrede.EvrovanProzentAusgabeAktivieren = False
+        Me.txtAnrede.EvrovanProzentText = "0,00000"
+        Me.txtAnrede.EvrovanSetDefaultValue = True
+        Me.txtAnrede.EvrovanWinContextMenuEnabled = True
         '
         'txtUserID
         '
@@ -923,16 +923,16 @@ Partial Class frmKurzBrief
         Me.txtUserID.Size = New System.Drawing.Size(74, 20)
         Me.txtUserID.TabIndex = 738
         Me.txtUserID.TabStop = False
-        Me.txtUserID.BelletraDataBoundProzentBox = False
-        Me.txtUserID.BelletraFormatEnabled = False
-        Me.txtUserID.BelletraFormatString = "#,##0.00"
-        Me.txtUserID.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.CurrencyFormat
-        Me.txtUserID.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtUserID.BelletraOnFocusTextSelected = False
-        Me.txtUserID.BelletraProzentAusgabeAktivieren = False
-        Me.txtUserID.BelletraProzentText = "0,00000"
-        Me.txtUserID.BelletraSetDefaultValue = True
-        Me.txtUserID.BelletraWinContextMenuEnabled = True
+        Me.txtUserID.EvrovanDataBoundProzentBox = False
+        Me.txtUserID.EvrovanFormatEnabled = False
+        Me.txtUserID.EvrovanFormatString = "#,##0.00"
+        Me.txtUserID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtUserID.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtUserID.EvrovanOnFocusTextSelected = False
+        Me.txtUserID.EvrovanProzentAusgabeAktivieren = False
+        Me.txtUserID.EvrovanProzentText = "0,00000"
+        Me.txtUserID.EvrovanSetDefaultValue = True
+        Me.txtUserID.EvrovanWinContextMenuEnabled = True
         '
         'GBoxZ
         '
@@ -995,7 +995,7 @@ Partial Class frmKurzBrief
         Me.txtDatum.Size = New System.Drawing.Size(165, 20)
         Me.txtDatum.TabIndex = 18
         Me.txtDatum.ValidatingType = GetType(Date)
-        Me.txtDatum.BelletraDataBoundAutoReplaceBlanks = False
+        Me.txtDatum.EvrovanDataBoundAutoReplaceBlanks = False
         '
         'txtIhreNachricht
         '
@@ -1006,7 +1006,7 @@ Partial Class frmKurzBrief
         Me.txtIhreNachricht.Size = New System.Drawing.Size(165, 20)
         Me.txtIhreNachricht.TabIndex = 16
         Me.txtIhreNachricht.ValidatingType = GetType(Date)
-        Me.txtIhreNachricht.BelletraDataBoundAutoReplaceBlanks = False
+        Me.txtIhreNachricht.EvrovanDataBoundAutoReplaceBlanks = False
         '
         'txtUnsereNachricht
         '
@@ -1017,7 +1017,7 @@ Partial Class frmKurzBrief
         Me.txtUnsereNachricht.Size = New System.Drawing.Size(151, 20)
         Me.txtUnsereNachricht.TabIndex = 15
         Me.txtUnsereNachricht.ValidatingType = GetType(Date)
-        Me.txtUnsereNachricht.BelletraDataBoundAutoReplaceBlanks = False
+        Me.txtUnsereNachricht.EvrovanDataBoundAutoReplaceBlanks = False
         '
         'ZoomHeaderLabel
         '
@@ -1068,16 +1068,16 @@ Partial Class frmKurzBrief
         Me.txtSachbearbeiter.ReadOnly = True
         Me.txtSachbearbeiter.Size = New System.Drawing.Size(149, 20)
         Me.txtSachbearbeiter.TabIndex = 12
-        Me.txtSachbearbeiter.BelletraDataBoundProzentBox = False
-        Me.txtSachbearbeiter.BelletraFormatEnabled = False
-        Me.txtSachbearbeiter.BelletraFormatString = "#,##0.00"
-        Me.txtSachbearbeiter.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.CurrencyFormat
-        Me.txtSachbearbeiter.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtSachbearbeiter.BelletraOnFocusTextSelected = False
-        Me.txtSachbearbeiter.BelletraProzentAusgabeAktivieren = False
-        Me.txtSachbearbeiter.BelletraProzentText = "0,00000"
-        Me.txtSachbearbeiter.BelletraSetDefaultValue = True
-        Me.txtSachbearbeiter.BelletraWinContextMenuEnabled = True
+        Me.txtSachbearbeiter.EvrovanDataBoundProzentBox = False
+        Me.txtSachbearbeiter.EvrovanFormatEnabled = False
+        Me.txtSachbearbeiter.EvrovanFormatString = "#,##0.00"
+        Me.txtSachbearbeiter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtSachbearbeiter.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtSachbearbeiter.EvrovanOnFocusTextSelected = False
+        Me.txtSachbearbeiter.EvrovanProzentAusgabeAktivieren = False
+        Me.txtSachbearbeiter.EvrovanProzentText = "0,00000"
+        Me.txtSachbearbeiter.EvrovanSetDefaultValue = True
+        Me.txtSachbearbeiter.EvrovanWinContextMenuEnabled = True
         Me.txtSachbearbeiter.Visible = False
         '
         'cmdAusblenden2
@@ -1103,9 +1103,9 @@ Partial Class frmKurzBrief
         Me.cmdAusblenden2.Belletra_BorderRadius = 0
         Me.cmdAusblenden2.Belletra_BorderSize = 1
         Me.cmdAusblenden2.Belletra_UseCustomFlatDesign = False
-        Me.cmdAusblenden2.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.cmdAusblenden2.BelletraClickOnEnter = False
-        Me.cmdAusblenden2.BelletraImageKey = Nothing
+        Me.cmdAusblenden2.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.cmdAusblenden2.EvrovanClickOnEnter = False
+        Me.cmdAusblenden2.EvrovanImageKey = Nothing
         Me.cmdAusblenden2.Visible = False
         '
         'txtIZeichen
@@ -1116,16 +1116,16 @@ Partial Class frmKurzBrief
         Me.txtIZeichen.ReadOnly = True
         Me.txtIZeichen.Size = New System.Drawing.Size(165, 20)
         Me.txtIZeichen.TabIndex = 14
-        Me.txtIZeichen.BelletraDataBoundProzentBox = False
-        Me.txtIZeichen.BelletraFormatEnabled = False
-        Me.txtIZeichen.BelletraFormatString = "#,##0.00"
-        Me.txtIZeichen.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.CurrencyFormat
-        Me.txtIZeichen.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtIZeichen.BelletraOnFocusTextSelected = False
-        Me.txtIZeichen.BelletraProzentAusgabeAktivieren = False
-        Me.txtIZeichen.BelletraProzentText = "0,00000"
-        Me.txtIZeichen.BelletraSetDefaultValue = True
-        Me.txtIZeichen.BelletraWinContextMenuEnabled = True
+        Me.txtIZeichen.EvrovanDataBoundProzentBox = False
+        Me.txtIZeichen.EvrovanFormatEnabled = False
+        Me.txtIZeichen.EvrovanFormatString = "#,##0.00"
+        Me.txtIZeichen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtIZeichen.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtIZeichen.EvrovanOnFocusTextSelected = False
+        Me.txtIZeichen.EvrovanProzentAusgabeAktivieren = False
+        Me.txtIZeichen.EvrovanProzentText = "0,00000"
+        Me.txtIZeichen.EvrovanSetDefaultValue = True
+        Me.txtIZeichen.EvrovanWinContextMenuEnabled = True
         '
         'txtUZeichen
         '
@@ -1135,16 +1135,16 @@ Partial Class frmKurzBrief
         Me.txtUZeichen.ReadOnly = True
         Me.txtUZeichen.Size = New System.Drawing.Size(151, 20)
         Me.txtUZeichen.TabIndex = 13
-        Me.txtUZeichen.BelletraDataBoundProzentBox = False
-        Me.txtUZeichen.BelletraFormatEnabled = False
-        Me.txtUZeichen.BelletraFormatString = "#,##0.00"
-        Me.txtUZeichen.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.CurrencyFormat
-        Me.txtUZeichen.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtUZeichen.BelletraOnFocusTextSelected = False
-        Me.txtUZeichen.BelletraProzentAusgabeAktivieren = False
-        Me.txtUZeichen.BelletraProzentText = "0,00000"
-        Me.txtUZeichen.BelletraSetDefaultValue = True
-        Me.txtUZeichen.BelletraWinContextMenuEnabled = True
+        Me.txtUZeichen.EvrovanDataBoundProzentBox = False
+        Me.txtUZeichen.EvrovanFormatEnabled = False
+        Me.txtUZeichen.EvrovanFormatString = "#,##0.00"
+        Me.txtUZeichen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtUZeichen.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtUZeichen.EvrovanOnFocusTextSelected = False
+        Me.txtUZeichen.EvrovanProzentAusgabeAktivieren = False
+        Me.txtUZeichen.EvrovanProzentText = "0,00000"
+        Me.txtUZeichen.EvrovanSetDefaultValue = True
+        Me.txtUZeichen.EvrovanWinContextMenuEnabled = True
         '
         'lblUnserZeichen
         '
@@ -1196,16 +1196,16 @@ Partial Class frmKurzBrief
         Me.txtBetreff.ReadOnly = True
         Me.txtBetreff.Size = New System.Drawing.Size(435, 20)
         Me.txtBetreff.TabIndex = 19
-        Me.txtBetreff.BelletraDataBoundProzentBox = False
-        Me.txtBetreff.BelletraFormatEnabled = False
-        Me.txtBetreff.BelletraFormatString = "#,##0.00"
-        Me.txtBetreff.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.CurrencyFormat
-        Me.txtBetreff.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtBetreff.BelletraOnFocusTextSelected = False
-        Me.txtBetreff.BelletraProzentAusgabeAktivieren = False
-        Me.txtBetreff.BelletraProzentText = "0,00000"
-        Me.txtBetreff.BelletraSetDefaultValue = True
-        Me.txtBetreff.BelletraWinContextMenuEnabled = True
+        Me.txtBetreff.EvrovanDataBoundProzentBox = False
+        Me.txtBetreff.EvrovanFormatEnabled = False
+        Me.txtBetreff.EvrovanFormatString = "#,##0.00"
+        Me.txtBetreff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtBetreff.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtBetreff.EvrovanOnFocusTextSelected = False
+        Me.txtBetreff.EvrovanProzentAusgabeAktivieren = False
+        Me.txtBetreff.EvrovanProzentText = "0,00000"
+        Me.txtBetreff.EvrovanSetDefaultValue = True
+        Me.txtBetreff.EvrovanWinContextMenuEnabled = True
         '
         'evrovan
         '
@@ -1227,9 +1227,9 @@ Partial Class frmKurzBrief
         Me.evrovan.Belletra_BorderRadius = 0
         Me.evrovan.Belletra_BorderSize = 1
         Me.evrovan.Belletra_UseCustomFlatDesign = False
-        Me.evrovan.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.evrovan.BelletraClickOnEnter = False
-        Me.evrovan.BelletraImageKey = Nothing
+        Me.evrovan.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.evrovan.EvrovanClickOnEnter = False
+        Me.evrovan.EvrovanImageKey = Nothing
         Me.evrovan.Visible = False
         '
         'EvrovanComboVorlagen
@@ -1264,9 +1264,9 @@ Partial Class frmKurzBrief
         Me.cmdFunktionen.Belletra_BorderRadius = 0
         Me.cmdFunktionen.Belletra_BorderSize = 1
         Me.cmdFunktionen.Belletra_UseCustomFlatDesign = False
-        Me.cmdFunktionen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.cmdFunktionen.BelletraClickOnEnter = False
-        Me.cmdFunktionen.BelletraImageKey = ""
+        Me.cmdFunktionen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.cmdFunktionen.EvrovanClickOnEnter = False
+        Me.cmdFunktionen.EvrovanImageKey = ""
         '
         'cmdVorschau
         '
@@ -1292,9 +1292,9 @@ Partial Class frmKurzBrief
         Me.cmdVorschau.Belletra_BorderRadius = 0
         Me.cmdVorschau.Belletra_BorderSize = 1
         Me.cmdVorschau.Belletra_UseCustomFlatDesign = False
-        Me.cmdVorschau.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.cmdVorschau.BelletraClickOnEnter = False
-        Me.cmdVorschau.BelletraImageKey = "Vorschau"
+        Me.cmdVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.cmdVorschau.EvrovanClickOnEnter = False
+        Me.cmdVorschau.EvrovanImageKey = "Vorschau"
         '
         'cmdSpeichern
         '
@@ -1316,9 +1316,9 @@ Partial Class frmKurzBrief
         Me.cmdSpeichern.Belletra_BorderRadius = 0
         Me.cmdSpeichern.Belletra_BorderSize = 1
         Me.cmdSpeichern.Belletra_UseCustomFlatDesign = False
-        Me.cmdSpeichern.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.cmdSpeichern.BelletraClickOnEnter = False
-        Me.cmdSpeichern.BelletraImageKey = Nothing
+        Me.cmdSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.cmdSpeichern.EvrovanClickOnEnter = False
+        Me.cmdSpeichern.EvrovanImageKey = Nothing
         Me.cmdSpeichern.Visible = False
         '
         'cmdBearbeiten
@@ -1341,9 +1341,9 @@ Partial Class frmKurzBrief
         Me.cmdBearbeiten.Belletra_BorderRadius = 0
         Me.cmdBearbeiten.Belletra_BorderSize = 1
         Me.cmdBearbeiten.Belletra_UseCustomFlatDesign = False
-        Me.cmdBearbeiten.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.cmdBearbeiten.BelletraClickOnEnter = False
-        Me.cmdBearbeiten.BelletraImageKey = Nothing
+        Me.cmdBearbeiten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.cmdBearbeiten.EvrovanClickOnEnter = False
+        Me.cmdBearbeiten.EvrovanImageKey = Nothing
         Me.cmdBearbeiten.Visible = False
         '
         'cmdAusblenden
@@ -1369,9 +1369,9 @@ Partial Class frmKurzBrief
         Me.cmdAusblenden.Belletra_BorderRadius = 0
         Me.cmdAusblenden.Belletra_BorderSize = 1
         Me.cmdAusblenden.Belletra_UseCustomFlatDesign = False
-        Me.cmdAusblenden.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.cmdAusblenden.BelletraClickOnEnter = False
-        Me.cmdAusblenden.BelletraImageKey = Nothing
+        Me.cmdAusblenden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.cmdAusblenden.EvrovanClickOnEnter = False
+        Me.cmdAusblenden.EvrovanImageKey = Nothing
         Me.cmdAusblenden.Visible = False
         '
         'cmdDrucken
@@ -1398,9 +1398,9 @@ Partial Class frmKurzBrief
         Me.cmdDrucken.Belletra_BorderRadius = 0
         Me.cmdDrucken.Belletra_BorderSize = 1
         Me.cmdDrucken.Belletra_UseCustomFlatDesign = False
-        Me.cmdDrucken.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.cmdDrucken.BelletraClickOnEnter = False
-        Me.cmdDrucken.BelletraImageKey = "Drucken"
+        Me.cmdDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.cmdDrucken.EvrovanClickOnEnter = False
+        Me.cmdDrucken.EvrovanImageKey = "Drucken"
         '
         'Button1
         '
@@ -1437,9 +1437,9 @@ Partial Class frmKurzBrief
         Me.EvrovanButton1.Belletra_BorderRadius = 0
         Me.EvrovanButton1.Belletra_BorderSize = 1
         Me.EvrovanButton1.Belletra_UseCustomFlatDesign = False
-        Me.EvrovanButton1.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.EvrovanButton1.BelletraClickOnEnter = False
-        Me.EvrovanButton1.BelletraImageKey = Nothing
+        Me.EvrovanButton1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.EvrovanButton1.EvrovanClickOnEnter = False
+        Me.EvrovanButton1.EvrovanImageKey = Nothing
         Me.EvrovanButton1.Visible = False
         '
         'cmdEditBriefVorlage
@@ -1487,8 +1487,8 @@ Partial Class frmKurzBrief
         Me.Controls.Add(Me.GBoxEditor)
         Me.Controls.Add(Me.cmdDrucken)
         Me.Name = "frmKurzBrief"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = -233
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = -233
         Me.GBoxEditor.ResumeLayout(False)
         Me.GBoxEditor.PerformLayout()
         CType(Me.Zoom, System.ComponentModel.ISupportInitialize).EndInit()

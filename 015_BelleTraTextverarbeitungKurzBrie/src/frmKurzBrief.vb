@@ -1,14 +1,14 @@
 Imports BelleTra.Textverarbeitung
 Imports BelleTra.Textverarbeitung.Briefvorlagen
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.Datenbank
 Imports BelleTra.Adressen.Allgemein
 Imports Belletra.Basis.Methoden
-Imports BelleTra.Basis.Controls
+Imports Quatero.Controls
 Imports System.Resources
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmKurzBrief
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -28,23 +28,23 @@ Partial Public Class frmKurzBrief
     Private components As System.ComponentModel.IContainer
 
 
-    Friend WithEvents cmdVorlage As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents ComboBoxVorlage As Belletra.Basis.Controls.BelletraComboBox
+    Friend WithEvents cmdVorlage As Quatero.Controls.EvrovanButton
+    Friend WithEvents ComboBoxVorlage As Quatero.Controls.EvrovanComboBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents txtFax As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtFax As Quatero.Controls.EvrovanTextBox
     Friend WithEvents lblFax As System.Windows.Forms.Label
-    Friend WithEvents txtTel As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtTel As Quatero.Controls.EvrovanTextBox
     Friend WithEvents lblTel As System.Windows.Forms.Label
     Friend WithEvents AdrHeaderLabel As System.Windows.Forms.Label
     Friend WithEvents ZoomHeaderLabel As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents CBSignatur As Belletra.Basis.Controls.BelletraComboBox
-    Friend WithEvents cmdSignatur As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents txtUnsereNachricht As Belletra.Basis.Controls.BelletraMaskedTextBox
-    Friend WithEvents txteMail As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents CBSignatur As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmdSignatur As Quatero.Controls.EvrovanButton
+    Friend WithEvents txtUnsereNachricht As Quatero.Controls.EvrovanMaskedTextBox
+    Friend WithEvents txteMail As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents txtIhreNachricht As Belletra.Basis.Controls.BelletraMaskedTextBox
-    Friend WithEvents txtDatum As Belletra.Basis.Controls.BelletraMaskedTextBox
+    Friend WithEvents txtIhreNachricht As Quatero.Controls.EvrovanMaskedTextBox
+    Friend WithEvents txtDatum As Quatero.Controls.EvrovanMaskedTextBox
     ''' <summary>
     ''' A TrackBar keeps Value within Minimum..Maximum, and setting a value outside that range
     ''' throws ArgumentOutOfRangeException, so computed zoom values must be clamped before
@@ -53,17 +53,17 @@ Partial Public Class frmKurzBrief
     Friend WithEvents Zoom As System.Windows.Forms.TrackBar
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents lblzoom As System.Windows.Forms.Label
-    Friend WithEvents CBSachbearbeiter As Belletra.Basis.Controls.BelletraComboBox
-    Friend WithEvents SBGrid As Belletra.Basis.Controls.BelletraDataGridView
+    Friend WithEvents CBSachbearbeiter As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents SBGrid As Quatero.Controls.EvrovanDataGridView
     Friend WithEvents bsSB As System.Windows.Forms.BindingSource
-    Friend WithEvents txtUserID As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtUserID As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents EvrovanButton1 As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents EvrovanButton1 As Quatero.Controls.EvrovanButton
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents cmdEditBriefVorlage As System.Windows.Forms.Button
-    Friend WithEvents cmbVorlage As Belletra.Basis.Controls.BelletraComboBox
-    Friend WithEvents CBGruppe As Belletra.Basis.Controls.BelletraComboBox
-    Friend WithEvents txtGruppe As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents cmbVorlage As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents CBGruppe As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents txtGruppe As Quatero.Controls.EvrovanTextBox
 
     ''' <summary>
     ''' These fields start at the language defaults (0, False or Nothing) until code assigns them. A

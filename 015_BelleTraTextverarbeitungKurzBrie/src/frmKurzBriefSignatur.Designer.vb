@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmKurzBriefSignatur
-    Inherits Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Form überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -21,22 +21,22 @@ Partial Class frmKurzBriefSignatur
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmKurzBriefSignatur))
-        Me.EvrovanSplitContainer1 = New Belletra.Controls.BelletraSplitContainer()
-        Me.EvrovanBindingNavigator1 = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.EvrovanSplitContainer1 = New Quatero.Controls.EvrovanSplitContainer()
+        Me.EvrovanBindingNavigator1 = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BS_Signatur = New System.Windows.Forms.BindingSource(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorSeparator1 = New System.Windows.Forms.ToolStripSeparator()
-        Me.cmdAddSignatur = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.BelletraDGVSignatur = New Belletra.Basis.Controls.BelletraDataGridView()
-        Me.UserIDName = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.cmdNeu = New Belletra.Basis.Controls.BelletraButton()
+        Me.cmdAddSignatur = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.BelletraDGVSignatur = New Quatero.Controls.EvrovanDataGridView()
+        Me.UserIDName = New Quatero.Controls.EvrovanTextBox()
+        Me.cmdNeu = New Quatero.Controls.EvrovanButton()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.txtUserID = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.SFH_Signatur = New Belletra.Basis.Controls.SubFormHolder()
+        Me.txtUserID = New Quatero.Controls.EvrovanTextBox()
+        Me.SFH_Signatur = New Quatero.Controls.SubFormHolder()
         Me.txtText = New System.Windows.Forms.Label()
         Me.txtBezeichnung = New System.Windows.Forms.Label()
-        Me.cmdSpeichern = New Belletra.Basis.Controls.BelletraButton()
-        Me.SignaturBezeichnung = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.cmdSpeichern = New Quatero.Controls.EvrovanButton()
+        Me.SignaturBezeichnung = New Quatero.Controls.EvrovanTextBox()
         Me.ColorDialog1 = New System.Windows.Forms.ColorDialog()
         CType(Me.EvrovanSplitContainer1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.EvrovanSplitContainer1.Panel1.SuspendLayout()
@@ -73,10 +73,10 @@ Partial Class frmKurzBriefSignatur
         Me.EvrovanSplitContainer1.Size = New System.Drawing.Size(655, 511)
         Me.EvrovanSplitContainer1.SplitterDistance = 193
         Me.EvrovanSplitContainer1.TabIndex = 0
-        Me.EvrovanSplitContainer1.BelletraSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
-        Me.EvrovanSplitContainer1.BelletraSCPanel2MinSize = 25
-        Me.EvrovanSplitContainer1.BelletraSCSplitterRegistryKey = Nothing
-        Me.EvrovanSplitContainer1.BelletraSCSplitterSaveOption = Belletra.Controls.BelletraSplitContainerSaveOption.SystemSettings_In_Registry
+        Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
+        Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = Nothing
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SystemSettings_In_Registry
         '
         'EvrovanBindingNavigator1
         '
@@ -125,7 +125,7 @@ Partial Class frmKurzBriefSignatur
         Me.cmdAddSignatur.Name = "cmdAddSignatur"
         Me.cmdAddSignatur.Size = New System.Drawing.Size(23, 22)
         Me.cmdAddSignatur.Text = "Neue Signatur anlegen"
-        Me.cmdAddSignatur.BelletraImageKey = "Plus"
+        Me.cmdAddSignatur.EvrovanImageKey = "Plus"
         '
         'BelletraDGVSignatur
         '
@@ -145,11 +145,11 @@ Partial Class frmKurzBriefSignatur
         Me.BelletraDGVSignatur.ShowCellToolTips = False
         Me.BelletraDGVSignatur.Size = New System.Drawing.Size(187, 468)
         Me.BelletraDGVSignatur.TabIndex = 0
-        Me.BelletraDGVSignatur.BelletraDGVColsNotInvisible = Nothing
-        Me.BelletraDGVSignatur.BelletraDGVEditColumns = Nothing
-        Me.BelletraDGVSignatur.BelletraDGVRegistryKey = "EvrovanForm_BelletraDGVSignatur"
-        Me.BelletraDGVSignatur.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.SystemSettings_In_Registry
-        Me.BelletraDGVSignatur.BelletraDGVStyle = True
+        Me.BelletraDGVSignatur.EvrovanDGVColsNotInvisible = Nothing
+        Me.BelletraDGVSignatur.EvrovanDGVEditColumns = Nothing
+        Me.BelletraDGVSignatur.EvrovanDGVRegistryKey = "EvrovanForm_BelletraDGVSignatur"
+        Me.BelletraDGVSignatur.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SystemSettings_In_Registry
+        Me.BelletraDGVSignatur.EvrovanDGVStyle = True
         '
         'UserIDName
         '
@@ -157,16 +157,16 @@ Partial Class frmKurzBriefSignatur
         Me.UserIDName.Name = "UserIDName"
         Me.UserIDName.Size = New System.Drawing.Size(155, 20)
         Me.UserIDName.TabIndex = 13
-        Me.UserIDName.BelletraDataBoundProzentBox = False
-        Me.UserIDName.BelletraFormatEnabled = False
-        Me.UserIDName.BelletraFormatString = "#,##0.00"
-        Me.UserIDName.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BeachteEigenschaft
-        Me.UserIDName.BelletraOnFocusCursorOnTextEnd = False
-        Me.UserIDName.BelletraOnFocusTextSelected = False
-        Me.UserIDName.BelletraProzentAusgabeAktivieren = False
-        Me.UserIDName.BelletraProzentText = "0,00000"
-        Me.UserIDName.BelletraSetDefaultValue = True
-        Me.UserIDName.BelletraWinContextMenuEnabled = True
+        Me.UserIDName.EvrovanDataBoundProzentBox = False
+        Me.UserIDName.EvrovanFormatEnabled = False
+        Me.UserIDName.EvrovanFormatString = "#,##0.00"
+        Me.UserIDName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.BeachteEigenschaft
+        Me.UserIDName.EvrovanOnFocusCursorOnTextEnd = False
+        Me.UserIDName.EvrovanOnFocusTextSelected = False
+        Me.UserIDName.EvrovanProzentAusgabeAktivieren = False
+        Me.UserIDName.EvrovanProzentText = "0,00000"
+        Me.UserIDName.EvrovanSetDefaultValue = True
+        Me.UserIDName.EvrovanWinContextMenuEnabled = True
         '
         'cmdNeu
         '
@@ -188,9 +188,9 @@ Partial Class frmKurzBriefSignatur
         Me.cmdNeu.Belletra_BorderRadius = 0
         Me.cmdNeu.Belletra_BorderSize = 1
         Me.cmdNeu.Belletra_UseCustomFlatDesign = False
-        Me.cmdNeu.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Belletra_Normal
-        Me.cmdNeu.BelletraClickOnEnter = False
-        Me.cmdNeu.BelletraImageKey = Nothing
+        Me.cmdNeu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.cmdNeu.EvrovanClickOnEnter = False
+        Me.cmdNeu.EvrovanImageKey = Nothing
         Me.cmdNeu.Visible = False
         '
         'Label1
@@ -208,16 +208,16 @@ Partial Class frmKurzBriefSignatur
         Me.txtUserID.Name = "txtUserID"
         Me.txtUserID.Size = New System.Drawing.Size(23, 20)
         Me.txtUserID.TabIndex = 11
-        Me.txtUserID.BelletraDataBoundProzentBox = False
-        Me.txtUserID.BelletraFormatEnabled = False
-        Me.txtUserID.BelletraFormatString = "#,##0.00"
-        Me.txtUserID.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BeachteEigenschaft
-        Me.txtUserID.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtUserID.BelletraOnFocusTextSelected = False
-        Me.txtUserID.BelletraProzentAusgabeAktivieren = False
-        Me.txtUserID.BelletraProzentText = "0,00000"
-        Me.txtUserID.BelletraSetDefaultValue = True
-        Me.txtUserID.BelletraWinContextMenuEnabled = True
+        Me.txtUserID.EvrovanDataBoundProzentBox = False
+        Me.txtUserID.EvrovanFormatEnabled = False
+        Me.txtUserID.EvrovanFormatString = "#,##0.00"
+        Me.txtUserID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.BeachteEigenschaft
+        Me.txtUserID.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtUserID.EvrovanOnFocusTextSelected = False
+        Me.txtUserID.EvrovanProzentAusgabeAktivieren = False
+        Me.txtUserID.EvrovanProzentText = "0,00000"
+        Me.txtUserID.EvrovanSetDefaultValue = True
+        Me.txtUserID.EvrovanWinContextMenuEnabled = True
         '
         'SFH_Signatur
         '
@@ -270,9 +270,9 @@ Partial Class frmKurzBriefSignatur
         Me.cmdSpeichern.Belletra_BorderRadius = 0
         Me.cmdSpeichern.Belletra_BorderSize = 1
         Me.cmdSpeichern.Belletra_UseCustomFlatDesign = False
-        Me.cmdSpeichern.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Belletra_Normal
-        Me.cmdSpeichern.BelletraClickOnEnter = False
-        Me.cmdSpeichern.BelletraImageKey = Nothing
+        Me.cmdSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.cmdSpeichern.EvrovanClickOnEnter = False
+        Me.cmdSpeichern.EvrovanImageKey = Nothing
         '
         'SignaturBezeichnung
         '
@@ -281,16 +281,16 @@ Partial Class frmKurzBriefSignatur
         Me.SignaturBezeichnung.Name = "SignaturBezeichnung"
         Me.SignaturBezeichnung.Size = New System.Drawing.Size(214, 20)
         Me.SignaturBezeichnung.TabIndex = 6
-        Me.SignaturBezeichnung.BelletraDataBoundProzentBox = False
-        Me.SignaturBezeichnung.BelletraFormatEnabled = False
-        Me.SignaturBezeichnung.BelletraFormatString = "#,##0.00"
-        Me.SignaturBezeichnung.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BeachteEigenschaft
-        Me.SignaturBezeichnung.BelletraOnFocusCursorOnTextEnd = False
-        Me.SignaturBezeichnung.BelletraOnFocusTextSelected = False
-        Me.SignaturBezeichnung.BelletraProzentAusgabeAktivieren = False
-        Me.SignaturBezeichnung.BelletraProzentText = "0,00000"
-        Me.SignaturBezeichnung.BelletraSetDefaultValue = True
-        Me.SignaturBezeichnung.BelletraWinContextMenuEnabled = True
+        Me.SignaturBezeichnung.EvrovanDataBoundProzentBox = False
+        Me.SignaturBezeichnung.EvrovanFormatEnabled = False
+        Me.SignaturBezeichnung.EvrovanFormatString = "#,##0.00"
+        Me.SignaturBezeichnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.BeachteEigenschaft
+        Me.SignaturBezeichnung.EvrovanOnFocusCursorOnTextEnd = False
+        Me.SignaturBezeichnung.EvrovanOnFocusTextSelected = False
+        Me.SignaturBezeichnung.EvrovanProzentAusgabeAktivieren = False
+        Me.SignaturBezeichnung.EvrovanProzentText = "0,00000"
+        Me.SignaturBezeichnung.EvrovanSetDefaultValue = True
+        Me.SignaturBezeichnung.EvrovanWinContextMenuEnabled = True
         '
         'frmKurzBriefSignatur
         '
@@ -298,8 +298,8 @@ Partial Class frmKurzBriefSignatur
         Me.ClientSize = New System.Drawing.Size(655, 511)
         Me.Controls.Add(Me.EvrovanSplitContainer1)
         Me.Name = "frmKurzBriefSignatur"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = -209
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = -209
         Me.EvrovanSplitContainer1.Panel1.ResumeLayout(False)
         Me.EvrovanSplitContainer1.Panel2.ResumeLayout(False)
         Me.EvrovanSplitContainer1.Panel2.PerformLayout()
@@ -313,21 +313,21 @@ Partial Class frmKurzBriefSignatur
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents EvrovanSplitContainer1 As Controls.BelletraSplitContainer
-    Friend WithEvents BelletraDGVSignatur As Basis.Controls.BelletraDataGridView
-    Friend WithEvents cmdNeu As Basis.Controls.BelletraButton
-    Friend WithEvents SFH_Signatur As Basis.Controls.SubFormHolder
+    Friend WithEvents EvrovanSplitContainer1 As Quatero.Controls.EvrovanSplitContainer
+    Friend WithEvents BelletraDGVSignatur As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents cmdNeu As Quatero.Controls.EvrovanButton
+    Friend WithEvents SFH_Signatur As Quatero.Controls.SubFormHolder
     Friend WithEvents txtText As System.Windows.Forms.Label
     Friend WithEvents txtBezeichnung As System.Windows.Forms.Label
-    Friend WithEvents cmdSpeichern As Basis.Controls.BelletraButton
-    Friend WithEvents SignaturBezeichnung As Basis.Controls.BelletraTextBox
+    Friend WithEvents cmdSpeichern As Quatero.Controls.EvrovanButton
+    Friend WithEvents SignaturBezeichnung As Quatero.Controls.EvrovanTextBox
     Friend WithEvents BS_Signatur As System.Windows.Forms.BindingSource
-    Friend WithEvents txtUserID As Basis.Controls.BelletraTextBox
+    Friend WithEvents txtUserID As Quatero.Controls.EvrovanTextBox
     Friend WithEvents ColorDialog1 As System.Windows.Forms.ColorDialog
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents UserIDName As Basis.Controls.BelletraTextBox
-    Friend WithEvents EvrovanBindingNavigator1 As Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents UserIDName As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents EvrovanBindingNavigator1 As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator1 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents cmdAddSignatur As Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents cmdAddSignatur As Quatero.Controls.EvrovanSmallToolStripButton
 End Class

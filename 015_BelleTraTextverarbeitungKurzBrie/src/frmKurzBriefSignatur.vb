@@ -1,5 +1,5 @@
 Public Class frmKurzBriefSignatur
-    Private SqlRe2 As Basis.Datenbank.SqlConnectResult
+    Private SqlRe2 As Quatero.Basis.Datenbank.SqlConnectResult
     Private Gebunden As Boolean = False
     Private StrSql2 As String
     Private SuchWertGridNeu As String
@@ -37,7 +37,7 @@ Public Class frmKurzBriefSignatur
     Private Sub Grid()
         StrSql2 = ""
         strsql2 = "SELECT * FROM KurzBriefSignaturen " & _
-            "WHERE UserID = " & Basis.Datentypen.UtilInt.NZ(Basis.ZugriffRecht.GetCurrentUserID, 0)
+            "WHERE UserID = " & Quatero.Basis.Datentypen.UtilInt.NZ(Quatero.Basis.ZugriffRecht.GetCurrentUserID, 0)
         SqlRe2 = BriefConnect.SqlConnector.GetDataEdit(strsql2)
         Me.BelletraDGVSignatur.DataSource = SqlRe2.DataTable
 
@@ -84,7 +84,7 @@ Public Class frmKurzBriefSignatur
 
             Exit Sub
         Else
-            If Basis.Datentypen.UtilString.IsStringLeer(Me.BelletraDGVSignatur.SelectedRows(0).Cells("ID").Value) = False Then
+            If Quatero.Basis.Datentypen.UtilString.IsStringLeer(Me.BelletraDGVSignatur.SelectedRows(0).Cells("ID").Value) = False Then
 
                 strsql2 = "SELECT * FROM KurzBriefSignaturen " & _
                           "WHERE ID = '" & Me.BelletraDGVSignatur.SelectedRows(0).Cells("ID").Value & "'"
@@ -131,7 +131,7 @@ Public Class frmKurzBriefSignatur
 
     End Sub
     Private Sub CreatePopUpMenue()
-        Dim PopUp As New Basis.Forms.PopUp(Me)
+        Dim PopUp As New Quatero.Basis.Forms.PopUp(Me)
         PopUp.AddItem("Anlegen", "neu", AddressOf cmdNeu_Click)
         PopUp.AddItem("Speichern", "speichern", AddressOf cmdSpeichern_Click)
         PopUp.AddItem("Löschen", "loeschen", AddressOf Löschen)
@@ -144,8 +144,8 @@ Public Class frmKurzBriefSignatur
         ' row is taken out of the binding source before a new one is added.
         If Not gespeichert Then
 
-            If Basis.Forms.BelletraMsgBox.Show("Sie haben die aktuelle Vorlage nicht gespeichert. Wollen Sie dies jetzt tun?",
-                Basis.Forms.BelletraMsgBoxStyle.Belletra_YesNo) = Basis.Forms.BelletraMsgBoxResult.Yes Then
+            If Quatero.Basis.Forms.EvrovanMsgBox.Show("Sie haben die aktuelle Vorlage nicht gespeichert. Wollen Sie dies jetzt tun?",
+                Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo) = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
                 speichern()
             Else
                 BS_Signatur.RemoveCurrent()
@@ -160,8 +160,8 @@ Public Class frmKurzBriefSignatur
     Private Sub AddSignatur()
         If Not gespeichert Then
 
-            If Basis.Forms.BelletraMsgBox.Show("Sie haben die aktuelle Vorlage nicht gespeichert. Wollen Sie dies jetzt tun?",
-                Basis.Forms.BelletraMsgBoxStyle.Belletra_YesNo) = Basis.Forms.BelletraMsgBoxResult.Yes Then
+            If Quatero.Basis.Forms.EvrovanMsgBox.Show("Sie haben die aktuelle Vorlage nicht gespeichert. Wollen Sie dies jetzt tun?",
+                Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo) = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
                 speichern()
             Else
                 BS_Signatur.RemoveCurrent()
@@ -177,11 +177,11 @@ Public Class frmKurzBriefSignatur
     End Sub
     Private Sub speichern()
         If Me.SignaturBezeichnung.Text = "" Then
-            Basis.Forms.BelletraMsgBox.Show("Bitte eine Bezeichnung eingeben!", Basis.Forms.BelletraMsgBoxStyle.Belletra_OkOnly)
+            Quatero.Basis.Forms.EvrovanMsgBox.Show("Bitte eine Bezeichnung eingeben!", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
         ' Written before EndEdit so the user ID goes into the bound row. A null user ID becomes 0.
-        Me.txtUserID.Text = Basis.Datentypen.UtilInt.NZ(Basis.ZugriffRecht.GetCurrentUserID, 0)
+        Me.txtUserID.Text = Quatero.Basis.Datentypen.UtilInt.NZ(Quatero.Basis.ZugriffRecht.GetCurrentUserID, 0)
 
         ' Commits values still pending in the bound controls to the table before it is saved.
         Me.BS_Signatur.EndEdit()
@@ -202,16 +202,16 @@ Public Class frmKurzBriefSignatur
     End Sub
     Private Sub Löschen()
         Try
-            If Basis.Forms.BelletraMsgBox.Show("Aktuelle Signatur löschen",
-                                              CType(21114, Basis.Forms.BelletraMsgBoxStyle),
+            If Quatero.Basis.Forms.EvrovanMsgBox.Show("Aktuelle Signatur löschen",
+                                              CType(21114, Quatero.Basis.Forms.EvrovanMsgBoxStyle),
                                               "Löschen",
                                               "Nicht löschen",
                                               "KurzBriefSignatur",
-                                              "Signatur löschen") = Basis.Forms.BelletraMsgBoxResult.Yes Then
+                                              "Signatur löschen") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
 
                 Dim id As Long = Me.BelletraDGVSignatur.Rows(rowIndex).Cells("ID").Value
 
-                If Basis.Datentypen.UtilInt.NumLeer(id) Then Exit Sub
+                If Quatero.Basis.Datentypen.UtilInt.NumLeer(id) Then Exit Sub
 
                 Dim SQL_comm3 As New SqlClient.SqlCommand
                 SQL_comm3.Connection = BriefConnect.SqlConnector.GetSqlCon

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmKurzBriefVorlagen
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -24,30 +24,30 @@ Partial Class frmKurzBriefVorlagen
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmKurzBriefVorlagen))
-        Dim BelletraDataGridViewDefaultColumn1 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn2 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn3 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn4 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn5 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Me.EvrovanSplitContainer1 = New Belletra.Controls.BelletraSplitContainer()
-        Me.EvrovanBindingNavigator1 = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Dim BelletraDataGridViewDefaultColumn1 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn2 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn3 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn4 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn5 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Me.EvrovanSplitContainer1 = New Quatero.Controls.EvrovanSplitContainer()
+        Me.EvrovanBindingNavigator1 = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BS_Vorlagen = New System.Windows.Forms.BindingSource(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
-        Me.cmdAddVorlage = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.BelletraDGVorlage = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.cmdAddVorlage = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.BelletraDGVorlage = New Quatero.Controls.EvrovanDataGridView()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.txtSort = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtSort = New Quatero.Controls.EvrovanTextBox()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.cmdAnlegen = New Belletra.Basis.Controls.BelletraButton()
-        Me.txtBetreff = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.cmdAnlegen = New Quatero.Controls.EvrovanButton()
+        Me.txtBetreff = New Quatero.Controls.EvrovanTextBox()
         Me.CBSchriftartVorlage = New System.Windows.Forms.CheckBox()
-        Me.SFH_Vorlagen = New Belletra.Basis.Controls.SubFormHolder()
+        Me.SFH_Vorlagen = New Quatero.Controls.SubFormHolder()
         Me.txtText = New System.Windows.Forms.Label()
         Me.txtBezeichnung = New System.Windows.Forms.Label()
-        Me.cmdSpeichern = New Belletra.Basis.Controls.BelletraButton()
-        Me.VorlageText = New Belletra.Controls.Belletra_RichTextBox()
-        Me.VorlageBezeichnung = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.cmdSpeichern = New Quatero.Controls.EvrovanButton()
+        Me.VorlageText = New Quatero.Controls.Evrovan_RichTextBox()
+        Me.VorlageBezeichnung = New Quatero.Controls.EvrovanTextBox()
         CType(Me.EvrovanSplitContainer1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.EvrovanSplitContainer1.Panel1.SuspendLayout()
         Me.EvrovanSplitContainer1.Panel2.SuspendLayout()
@@ -86,10 +86,10 @@ Partial Class frmKurzBriefVorlagen
         Me.EvrovanSplitContainer1.Size = New System.Drawing.Size(762, 470)
         Me.EvrovanSplitContainer1.SplitterDistance = 252
         Me.EvrovanSplitContainer1.TabIndex = 0
-        Me.EvrovanSplitContainer1.BelletraSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
-        Me.EvrovanSplitContainer1.BelletraSCPanel2MinSize = 25
-        Me.EvrovanSplitContainer1.BelletraSCSplitterRegistryKey = Nothing
-        Me.EvrovanSplitContainer1.BelletraSCSplitterSaveOption = Nothing
+        Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
+        Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = Nothing
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Nothing
         '
         'EvrovanBindingNavigator1
         '
@@ -135,7 +135,7 @@ Partial Class frmKurzBriefVorlagen
         Me.cmdAddVorlage.Name = "cmdAddVorlage"
         Me.cmdAddVorlage.Size = New System.Drawing.Size(23, 22)
         Me.cmdAddVorlage.Text = "Neue Vorlage anlegen"
-        Me.cmdAddVorlage.BelletraImageKey = "Plus"
+        Me.cmdAddVorlage.EvrovanImageKey = "Plus"
         '
         'BelletraDGVorlage
         '
@@ -154,7 +154,7 @@ Partial Class frmKurzBriefVorlagen
         Me.BelletraDGVorlage.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.BelletraDGVorlage.Size = New System.Drawing.Size(246, 426)
         Me.BelletraDGVorlage.TabIndex = 0
-        Me.BelletraDGVorlage.BelletraDGVColsNotInvisible = Nothing
+        Me.BelletraDGVorlage.EvrovanDGVColsNotInvisible = Nothing
         BelletraDataGridViewDefaultColumn1.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn1.Name = "ID"
         BelletraDataGridViewDefaultColumn1.Visible = False
@@ -171,14 +171,14 @@ Partial Class frmKurzBriefVorlagen
         BelletraDataGridViewDefaultColumn5.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn5.Name = "Sortierung"
         BelletraDataGridViewDefaultColumn5.Width = 50
-        Me.BelletraDGVorlage.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
-        Me.BelletraDGVorlage.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
-        Me.BelletraDGVorlage.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
-        Me.BelletraDGVorlage.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
-        Me.BelletraDGVorlage.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
-        Me.BelletraDGVorlage.BelletraDGVEditColumns = Nothing
-        Me.BelletraDGVorlage.BelletraDGVRegistryKey = "KurzBriefVorlagenGrid"
-        Me.BelletraDGVorlage.BelletraDGVSaveOption = Nothing
+        Me.BelletraDGVorlage.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
+        Me.BelletraDGVorlage.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
+        Me.BelletraDGVorlage.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
+        Me.BelletraDGVorlage.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
+        Me.BelletraDGVorlage.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
+        Me.BelletraDGVorlage.EvrovanDGVEditColumns = Nothing
+        Me.BelletraDGVorlage.EvrovanDGVRegistryKey = "KurzBriefVorlagenGrid"
+        Me.BelletraDGVorlage.EvrovanDGVSaveOption = Nothing
         '
         'Label2
         '
@@ -196,16 +196,16 @@ Partial Class frmKurzBriefVorlagen
         Me.txtSort.Name = "txtSort"
         Me.txtSort.Size = New System.Drawing.Size(94, 20)
         Me.txtSort.TabIndex = 100
-        Me.txtSort.BelletraDataBoundProzentBox = False
-        Me.txtSort.BelletraFormatEnabled = False
-        Me.txtSort.BelletraFormatString = "#,##0.00"
-        Me.txtSort.BelletraFormatValueTyp = Nothing
-        Me.txtSort.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtSort.BelletraOnFocusTextSelected = False
-        Me.txtSort.BelletraProzentAusgabeAktivieren = False
-        Me.txtSort.BelletraProzentText = "0,00000"
-        Me.txtSort.BelletraSetDefaultValue = True
-        Me.txtSort.BelletraWinContextMenuEnabled = True
+        Me.txtSort.EvrovanDataBoundProzentBox = False
+        Me.txtSort.EvrovanFormatEnabled = False
+        Me.txtSort.EvrovanFormatString = "#,##0.00"
+        Me.txtSort.EvrovanFormatValueTyp = Nothing
+        Me.txtSort.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtSort.EvrovanOnFocusTextSelected = False
+        Me.txtSort.EvrovanProzentAusgabeAktivieren = False
+        Me.txtSort.EvrovanProzentText = "0,00000"
+        Me.txtSort.EvrovanSetDefaultValue = True
+        Me.txtSort.EvrovanWinContextMenuEnabled = True
         '
         'Label1
         '
@@ -237,9 +237,9 @@ Partial Class frmKurzBriefVorlagen
         Me.cmdAnlegen.Belletra_BorderRadius = 0
         Me.cmdAnlegen.Belletra_BorderSize = 1
         Me.cmdAnlegen.Belletra_UseCustomFlatDesign = False
-        Me.cmdAnlegen.BelletraButtonSize = Nothing
-        Me.cmdAnlegen.BelletraClickOnEnter = False
-        Me.cmdAnlegen.BelletraImageKey = "Plus"
+        Me.cmdAnlegen.EvrovanButtonSize = Nothing
+        Me.cmdAnlegen.EvrovanClickOnEnter = False
+        Me.cmdAnlegen.EvrovanImageKey = "Plus"
         Me.cmdAnlegen.Visible = False
         '
         'txtBetreff
@@ -251,16 +251,16 @@ Partial Class frmKurzBriefVorlagen
         Me.txtBetreff.Name = "txtBetreff"
         Me.txtBetreff.Size = New System.Drawing.Size(481, 20)
         Me.txtBetreff.TabIndex = 1
-        Me.txtBetreff.BelletraDataBoundProzentBox = False
-        Me.txtBetreff.BelletraFormatEnabled = False
-        Me.txtBetreff.BelletraFormatString = "#,##0.00"
-        Me.txtBetreff.BelletraFormatValueTyp = Nothing
-        Me.txtBetreff.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtBetreff.BelletraOnFocusTextSelected = False
-        Me.txtBetreff.BelletraProzentAusgabeAktivieren = False
-        Me.txtBetreff.BelletraProzentText = "0,00000"
-        Me.txtBetreff.BelletraSetDefaultValue = True
-        Me.txtBetreff.BelletraWinContextMenuEnabled = True
+        Me.txtBetreff.EvrovanDataBoundProzentBox = False
+        Me.txtBetreff.EvrovanFormatEnabled = False
+        Me.txtBetreff.EvrovanFormatString = "#,##0.00"
+        Me.txtBetreff.EvrovanFormatValueTyp = Nothing
+        Me.txtBetreff.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtBetreff.EvrovanOnFocusTextSelected = False
+        Me.txtBetreff.EvrovanProzentAusgabeAktivieren = False
+        Me.txtBetreff.EvrovanProzentText = "0,00000"
+        Me.txtBetreff.EvrovanSetDefaultValue = True
+        Me.txtBetreff.EvrovanWinContextMenuEnabled = True
         '
         'CBSchriftartVorlage
         '
@@ -324,9 +324,9 @@ Partial Class frmKurzBriefVorlagen
         Me.cmdSpeichern.Belletra_BorderRadius = 3
         Me.cmdSpeichern.Belletra_BorderSize = 1
         Me.cmdSpeichern.Belletra_UseCustomFlatDesign = False
-        Me.cmdSpeichern.BelletraButtonSize = Nothing
-        Me.cmdSpeichern.BelletraClickOnEnter = False
-        Me.cmdSpeichern.BelletraImageKey = Nothing
+        Me.cmdSpeichern.EvrovanButtonSize = Nothing
+        Me.cmdSpeichern.EvrovanClickOnEnter = False
+        Me.cmdSpeichern.EvrovanImageKey = Nothing
         '
         'VorlageText
         '
@@ -343,7 +343,7 @@ Partial Class frmKurzBriefVorlagen
         Me.VorlageText.TabStop = False
         Me.VorlageText.Text = ""
         Me.VorlageText.TextGeändert = True
-        Me.VorlageText.BelletraSelectionAlignment = Belletra.Controls.Belletra_RichTextBox.TextAlign.Left
+        Me.VorlageText.EvrovanSelectionAlignment = Quatero.Controls.Evrovan_RichTextBox.TextAlign.Left
         Me.VorlageText.Visible = False
         '
         'VorlageBezeichnung
@@ -353,16 +353,16 @@ Partial Class frmKurzBriefVorlagen
         Me.VorlageBezeichnung.Name = "VorlageBezeichnung"
         Me.VorlageBezeichnung.Size = New System.Drawing.Size(214, 20)
         Me.VorlageBezeichnung.TabIndex = 0
-        Me.VorlageBezeichnung.BelletraDataBoundProzentBox = False
-        Me.VorlageBezeichnung.BelletraFormatEnabled = False
-        Me.VorlageBezeichnung.BelletraFormatString = "#,##0.00"
-        Me.VorlageBezeichnung.BelletraFormatValueTyp = Nothing
-        Me.VorlageBezeichnung.BelletraOnFocusCursorOnTextEnd = False
-        Me.VorlageBezeichnung.BelletraOnFocusTextSelected = False
-        Me.VorlageBezeichnung.BelletraProzentAusgabeAktivieren = False
-        Me.VorlageBezeichnung.BelletraProzentText = "0,00000"
-        Me.VorlageBezeichnung.BelletraSetDefaultValue = True
-        Me.VorlageBezeichnung.BelletraWinContextMenuEnabled = True
+        Me.VorlageBezeichnung.EvrovanDataBoundProzentBox = False
+        Me.VorlageBezeichnung.EvrovanFormatEnabled = False
+        Me.VorlageBezeichnung.EvrovanFormatString = "#,##0.00"
+        Me.VorlageBezeichnung.EvrovanFormatValueTyp = Nothing
+        Me.VorlageBezeichnung.EvrovanOnFocusCursorOnTextEnd = False
+        Me.VorlageBezeichnung.EvrovanOnFocusTextSelected = False
+        Me.VorlageBezeichnung.EvrovanProzentAusgabeAktivieren = False
+        Me.VorlageBezeichnung.EvrovanProzentText = "0,00000"
+        Me.VorlageBezeichnung.EvrovanSetDefaultValue = True
+        Me.VorlageBezeichnung.EvrovanWinContextMenuEnabled = True
         '
         'frmKurzBriefVorlagen
         '
@@ -371,8 +371,8 @@ Partial Class frmKurzBriefVorlagen
         Me.ClientSize = New System.Drawing.Size(762, 470)
         Me.Controls.Add(Me.EvrovanSplitContainer1)
         Me.Name = "frmKurzBriefVorlagen"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = -168
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = -168
         Me.EvrovanSplitContainer1.Panel1.ResumeLayout(False)
         Me.EvrovanSplitContainer1.Panel2.ResumeLayout(False)
         Me.EvrovanSplitContainer1.Panel2.PerformLayout()
@@ -387,23 +387,23 @@ Partial Class frmKurzBriefVorlagen
 
     End Sub
 
-    Friend WithEvents EvrovanSplitContainer1 As Controls.BelletraSplitContainer
-    Friend WithEvents BelletraDGVorlage As Basis.Controls.BelletraDataGridView
+    Friend WithEvents EvrovanSplitContainer1 As Quatero.Controls.EvrovanSplitContainer
+    Friend WithEvents BelletraDGVorlage As Quatero.Controls.EvrovanDataGridView
     Friend WithEvents BS_Vorlagen As BindingSource
-    Friend WithEvents VorlageText As Controls.Belletra_RichTextBox
-    Friend WithEvents VorlageBezeichnung As Basis.Controls.BelletraTextBox
-    Friend WithEvents cmdAnlegen As Basis.Controls.BelletraButton
-    Friend WithEvents cmdSpeichern As Basis.Controls.BelletraButton
+    Friend WithEvents VorlageText As Quatero.Controls.Evrovan_RichTextBox
+    Friend WithEvents VorlageBezeichnung As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents cmdAnlegen As Quatero.Controls.EvrovanButton
+    Friend WithEvents cmdSpeichern As Quatero.Controls.EvrovanButton
     Friend WithEvents txtText As Label
     Friend WithEvents txtBezeichnung As Label
-    Friend WithEvents SFH_Vorlagen As Basis.Controls.SubFormHolder
+    Friend WithEvents SFH_Vorlagen As Quatero.Controls.SubFormHolder
     Friend WithEvents CBSchriftartVorlage As CheckBox
     Friend WithEvents Label1 As Label
-    Friend WithEvents txtBetreff As Basis.Controls.BelletraTextBox
-    Friend WithEvents EvrovanBindingNavigator1 As Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents txtBetreff As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents EvrovanBindingNavigator1 As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As ToolStripLabel
     Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
-    Friend WithEvents cmdAddVorlage As Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents cmdAddVorlage As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents Label2 As Label
-    Friend WithEvents txtSort As Basis.Controls.BelletraTextBox
+    Friend WithEvents txtSort As Quatero.Controls.EvrovanTextBox
 End Class

@@ -1,6 +1,6 @@
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Forms
 Imports Belletra.Basis.Log
 
 Public Class frmKurzBriefVorlagen
@@ -111,7 +111,7 @@ Public Class frmKurzBriefVorlagen
     End Sub
     Private Sub CreatePopUpMenue()
 
-        Dim p As New Belletra.Basis.Forms.PopUp(Me)
+        Dim p As New Quatero.Basis.Forms.PopUp(Me)
         p.AddItem("Anlegen", "neu", AddressOf cmdAnlegen_Click)
         p.AddItem("Speichern", "speichern", AddressOf cmdSpeichern_Click)
         p.AddItem("Löschen", "loeschen", Sub() Löschen())
@@ -122,8 +122,8 @@ Public Class frmKurzBriefVorlagen
 
         ' ist die aktuelle Vorlage  irgendwie verändert worden oder neu, kann es passieren das Sie nicht gespeichert wurde?
         If Not gespeichert Then
-            If BelletraMsgBox.Show("Sie haben die aktuelle Vorlage nicht gespeichert. Wollen Sie dies jetzt tun?",
-                            BelletraMsgBoxStyle.YesNo) = BelletraMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Sie haben die aktuelle Vorlage nicht gespeichert. Wollen Sie dies jetzt tun?",
+                            EvrovanMsgBoxStyle.ButtonYesNo) = EvrovanMsgBoxResult.EvrovanYes Then
                 speichern()
             Else
                 ' Declining discards the current unsaved row before a new one is added.
@@ -140,8 +140,8 @@ Public Class frmKurzBriefVorlagen
 
         'ist die aktuelle Vorlage  irgendwie verändert worden oder neu, kann es passieren das Sie nicht gespeichert wurde?
         If Not gespeichert Then
-            If BelletraMsgBox.Show("Sie haben die aktuelle Vorlage nicht gespeichert. Wollen Sie dies jetzt tun?",
-                            BelletraMsgBoxStyle.YesNo) = BelletraMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Sie haben die aktuelle Vorlage nicht gespeichert. Wollen Sie dies jetzt tun?",
+                            EvrovanMsgBoxStyle.ButtonYesNo) = EvrovanMsgBoxResult.EvrovanYes Then
                 speichern()
             Else
                 Me.BS_Vorlagen.RemoveCurrent()
@@ -161,7 +161,7 @@ Public Class frmKurzBriefVorlagen
 
         ' An empty name stops the save before EndEdit, so the pending edit stays open.
         If VorlageBezeichnung.Text = "" Then
-            BelletraMsgBox.Show("Bitte eine Bezeichnung eingeben!")
+            EvrovanMsgBox.Show("Bitte eine Bezeichnung eingeben!")
             Exit Sub
         End If
         'zuerst alles schon in den Feldern eingegebenen Eingaben in die Datenbank speichern
@@ -189,9 +189,9 @@ Public Class frmKurzBriefVorlagen
     Private Sub Löschen()
 
         Try
-            If BelletraMsgBox.Show("Aktuellen Brief löschen",
-                 CType(21114, BelletraMsgBoxStyle),
-                 "Löschen", "Nicht löschen", "KurzBrief", "KurzBrief löschen") = BelletraMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Aktuellen Brief löschen",
+                 CType(21114, EvrovanMsgBoxStyle),
+                 "Löschen", "Nicht löschen", "KurzBrief", "KurzBrief löschen") = EvrovanMsgBoxResult.EvrovanYes Then
                 ' rowIndex comes from the last mouse click, not from the current selection.
                 Dim x As Long = BelletraDGVorlage.Rows(rowIndex).Cells("ID").Value
                 If UtilInt.NumLeer(x) Then

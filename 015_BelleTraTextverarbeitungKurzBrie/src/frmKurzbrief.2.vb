@@ -1,11 +1,11 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.Registry
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.Controls
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis
+Imports Quatero.Basis.Registry
+Imports Quatero.Basis.Forms
+Imports Quatero.Controls
+Imports Quatero.Basis.Datentypen
 Imports Belletra.Textverarbeitung.Datenbank
 Partial Public Class frmKurzBrief
-    Inherits BelletraForm
+    Inherits EvrovanForm
 
     Dim AdrBoxState As Integer = 0
     Dim ZoomBoxState As Integer = 0

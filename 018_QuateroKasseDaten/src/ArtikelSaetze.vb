@@ -103,19 +103,19 @@ Public Class clsDaten_Artikel_Suche_Row_Anzeige
 
     Public Property ISBN As String
         Get
-            Return Belletra.Basis.Datentypen.UtilString.NZ(Row.ISBN)
+            Return Quatero.Basis.Datentypen.UtilString.NZ(Row.ISBN)
         End Get
         Set(value As String)
-            Row.ISBN = Belletra.Basis.Datentypen.UtilString.NZ(value)
+            Row.ISBN = Quatero.Basis.Datentypen.UtilString.NZ(value)
             PropertyChanged("ISBN")
         End Set
     End Property
     Public Property KurzText As String
         Get
-            Return Belletra.Basis.Datentypen.UtilString.NZ(Row.Matchcode)
+            Return Quatero.Basis.Datentypen.UtilString.NZ(Row.Matchcode)
         End Get
         Set(value As String)
-            Row.Matchcode = Belletra.Basis.Datentypen.UtilString.NZ(value)
+            Row.Matchcode = Quatero.Basis.Datentypen.UtilString.NZ(value)
             PropertyChanged("KurzText")
         End Set
     End Property

@@ -1,7 +1,7 @@
 Option Explicit On
 Option Strict Off
 Imports Quatero.Basis.Datentypen
-Imports belletra.basis
+Imports Quatero.basis
 
 ''' <summary>
 ''' One till receipt, identified by KassenNr and BelegNr. The other properties choose layout, copies

@@ -7,9 +7,9 @@ Imports Belletra.POS.CashDrawer
 Imports Quatero.Basis.Datentypen
 Imports Quatero.Basis.Forms
 Imports Belletra.POS
-Imports Belletra.Basis
+Imports Quatero.Basis
 Imports Belletra.Basis.Variables
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis.Registry
 Imports System.IO
 Public Class DiverseFunktionen
 

@@ -4,9 +4,9 @@ Imports System.Data.SqlClient
 Imports Quatero.Basis.Datentypen
 Imports Quatero.Basis.MVVM
 Imports BelleTra.Artikel.Allgemein
-Imports belleTra.Basis
+Imports Quatero.Basis
 Imports Belletra.Basis.CodeEngine
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 Imports Belletra.Basis.MVVM
 Imports LiBraSBiblio.modArtikel
 Imports LiBraSBiblio.modString

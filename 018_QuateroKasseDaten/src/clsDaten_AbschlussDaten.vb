@@ -6,7 +6,7 @@ Imports Quatero.Basis.App
 Imports Quatero.Basis.Datentypen
 Imports Quatero.Basis.WPF
 Imports Belletra.POS
-Imports Belletra.Basis
+Imports Quatero.Basis
 Imports Belletra.Basis.Variables
 
 ''' <summary>

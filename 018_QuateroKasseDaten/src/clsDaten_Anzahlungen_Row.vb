@@ -1,4 +1,4 @@
-Imports Belletra.Basis
+Imports Quatero.Basis
 Public Class clsDaten_Anzahlungen_Row
     Inherits clsDaten_Anzahlungen_Row_Definition
 

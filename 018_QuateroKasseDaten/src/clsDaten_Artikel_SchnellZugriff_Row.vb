@@ -1,4 +1,4 @@
-Imports Belletra.Basis
+Imports Quatero.Basis
 Public Class clsDaten_Artikel_SchnellZugriff_Row
     Inherits clsDaten_Artikel_SchnellZugriff_Row_Definition
 

@@ -1001,7 +1001,7 @@ Public Class clsDaten_Belege
             ' Busy-waits while another till holds the number lock. Every 100000 checks the user is
             ' asked; answer 7 (the second button, "Sperrung umgehen") leaves the wait and takes
             ' the lock anyway.
-            While Belletra.Basis.Nummernkreise.isLockedKasse(KassenNr) = True
+            While Quatero.Basis.Nummernkreise.isLockedKasse(KassenNr) = True
                 WaitCounter += 1
                 If WaitCounter = 100000 Then
                     If EvrovanWpfMsgBox.Show("Kasse", "BelegNummer blockiert", "Es konnte keine neue Belegnummer geladen werden, da eine andere Kasse die Nummernkreise blockiert", "Sperrung aktiv", "Weiter warten", "Sperrung umgehen") = 7 Then
@@ -1012,7 +1012,7 @@ Public Class clsDaten_Belege
                 End If
             End While
 
-            Belletra.Basis.Nummernkreise.LockKasse(Me.KassenNr)
+            Quatero.Basis.Nummernkreise.LockKasse(Me.KassenNr)
             BelegNr = objBelegeTableAdapter.Get_NeueBelegNummer(KassenNr)
             'Nummernvergabecheck
             While True
@@ -1070,7 +1070,7 @@ Public Class clsDaten_Belege
                                     EvrovanWpfMsgBox.Show("Kasse", "keine ClientID", "Für die gewählte Kasse kann keine KassenSichV ID generiert werden - Fehler beim Erzeugen der ClientID!" & vbNewLine & vbNewLine &
                                                                      "Bitte melden Sie sich beim Support." & vbNewLine & vbNewLine &
                                                                      "Vorgang wird abgebrochen", "KassenSichV", "OK")
-                                    Belletra.Basis.Nummernkreise.UnlockKasse(Me.KassenNr)
+                                    Quatero.Basis.Nummernkreise.UnlockKasse(Me.KassenNr)
                                     Return 0
                                 End If
                             Else
@@ -1079,7 +1079,7 @@ Public Class clsDaten_Belege
                                     EvrovanWpfMsgBox.Show("Kasse", "keine ClientID", "Für die gewählte Kasse kann keine KassenSichV ID generiert werden - Lizenzen aufgebraucht!" & vbNewLine & vbNewLine &
                                                                  "Bitte melden Sie sich beim Support wenn eine weitere ID benötigt wird." & vbNewLine & vbNewLine &
                                                                  "Vorgang wird abgebrochen", "KassenSichV", "OK")
-                                    Belletra.Basis.Nummernkreise.UnlockKasse(Me.KassenNr)
+                                    Quatero.Basis.Nummernkreise.UnlockKasse(Me.KassenNr)
                                     Return 0
                                 End If
                             End If
@@ -1122,13 +1122,13 @@ Public Class clsDaten_Belege
             End With
             objNeuerBelegTableAdapter.AddKassenBelegeRow(objneuerbeleg)
             objBelegeTableAdapter.Update(objNeuerBelegTableAdapter)
-            Belletra.Basis.Nummernkreise.UnlockKasse(Me.KassenNr)
+            Quatero.Basis.Nummernkreise.UnlockKasse(Me.KassenNr)
             Get_Beleg()
             Return BelegNr
         Catch ex As Exception
             Belletra.Basis.Logging.Alert(Belletra.Basis.Logging.LibrasModul.LibrasVorgaben, "Fehler beim Anlegen eines Belegs, Nummernkreis evt. noch gesperrt", ex)
             MsgBox("Fehler beim Anlegen eines Belegs: " & ex.ToString)
-            Belletra.Basis.Nummernkreise.UnlockKasse(Me.KassenNr)
+            Quatero.Basis.Nummernkreise.UnlockKasse(Me.KassenNr)
             Return 0
         End Try
     End Function

@@ -205,13 +205,13 @@ Public Class clsDaten_Gutscheine
     ''' </summary>
     Private Function NeueGutschriftNummer() As Integer
         Dim ReturnNummer As Integer = 0
-        Dim objNN As New Belletra.Basis.Nummernkreise
+        Dim objNN As New Quatero.Basis.Nummernkreise
         objNN.MeldungAusgeben = False
         objNN.NurVorschlag = False
         objNN.NeueBelegNummer = ""
         objNN.ManuelleNummer = False
         objNN.KassenNummer = KassenNr
-        objNN.BelegArt = Belletra.Basis.Nummernkreise.Beleg.Gutschrift
+        objNN.BelegArt = Quatero.Basis.Nummernkreise.Beleg.Gutschrift
         objNN.NeueNummer()
         ReturnNummer = CInt(objNN.NeueBelegNummer)
         Return ReturnNummer

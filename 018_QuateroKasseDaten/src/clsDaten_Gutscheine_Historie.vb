@@ -1,4 +1,4 @@
-Imports Belletra.Basis
+Imports Quatero.Basis
 Imports Belletra.Basis.Variables
 
 ''' <summary>

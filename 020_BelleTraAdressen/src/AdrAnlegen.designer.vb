@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrAnlegen
-    Inherits Belletra.Basis.Vorgaben.VorgabeForm
+    Inherits Quatero.Basis.Vorgaben.VorgabeForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -23,14 +23,14 @@ Partial Class AdrAnlegen
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.Label1 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
-        Me.VorgabeCheckBox1 = New Belletra.Basis.Vorgaben.VorgabeCheckBox
-        Me.VorgabeCheckBox2 = New Belletra.Basis.Vorgaben.VorgabeCheckBox
+        Me.VorgabeCheckBox1 = New Quatero.Basis.Vorgaben.VorgabeCheckBox
+        Me.VorgabeCheckBox2 = New Quatero.Basis.Vorgaben.VorgabeCheckBox
         Me.Label9 = New System.Windows.Forms.Label
         Me.Label8 = New System.Windows.Forms.Label
-        Me.CheckBox2 = New Belletra.Basis.Vorgaben.VorgabeCheckBox
-        Me.CheckBox1 = New Belletra.Basis.Vorgaben.VorgabeCheckBox
+        Me.CheckBox2 = New Quatero.Basis.Vorgaben.VorgabeCheckBox
+        Me.CheckBox1 = New Quatero.Basis.Vorgaben.VorgabeCheckBox
         Me.Label4 = New System.Windows.Forms.Label
-        Me.chkMehfachStart = New Belletra.Basis.Vorgaben.VorgabeCheckBox
+        Me.chkMehfachStart = New Quatero.Basis.Vorgaben.VorgabeCheckBox
         Me.GroupBox2.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
@@ -96,8 +96,8 @@ Partial Class AdrAnlegen
         Me.VorgabeCheckBox1.VorgabeDefaultValue = "True"
         Me.VorgabeCheckBox1.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox1.VorgabeKey = "AdrAnlegen_VisibleHyperlinks"
-        Me.VorgabeCheckBox1.VorgabeRegistrySection = Belletra.Basis.Registry.RegistrySection.Benutzer
-        Me.VorgabeCheckBox1.VorgabeTyp = Belletra.Basis.Vorgaben.VorgabeType.Bool
+        Me.VorgabeCheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
+        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Bool
         '
         'VorgabeCheckBox2
         '
@@ -110,8 +110,8 @@ Partial Class AdrAnlegen
         Me.VorgabeCheckBox2.VorgabeDefaultValue = "True"
         Me.VorgabeCheckBox2.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox2.VorgabeKey = "AdrAnlegen_VisibleInteressen"
-        Me.VorgabeCheckBox2.VorgabeRegistrySection = Belletra.Basis.Registry.RegistrySection.Benutzer
-        Me.VorgabeCheckBox2.VorgabeTyp = Belletra.Basis.Vorgaben.VorgabeType.Bool
+        Me.VorgabeCheckBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
+        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Bool
         '
         'Label9
         '
@@ -142,8 +142,8 @@ Partial Class AdrAnlegen
         Me.CheckBox2.VorgabeDefaultValue = "True"
         Me.CheckBox2.VorgabeInfoText = Nothing
         Me.CheckBox2.VorgabeKey = "AdrAnlegen_VisibleNotizen"
-        Me.CheckBox2.VorgabeRegistrySection = Belletra.Basis.Registry.RegistrySection.Benutzer
-        Me.CheckBox2.VorgabeTyp = Belletra.Basis.Vorgaben.VorgabeType.Bool
+        Me.CheckBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
+        Me.CheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Bool
         '
         'CheckBox1
         '
@@ -156,8 +156,8 @@ Partial Class AdrAnlegen
         Me.CheckBox1.VorgabeDefaultValue = "True"
         Me.CheckBox1.VorgabeInfoText = Nothing
         Me.CheckBox1.VorgabeKey = "AdrAnlegen_VisibleKontakt"
-        Me.CheckBox1.VorgabeRegistrySection = Belletra.Basis.Registry.RegistrySection.Benutzer
-        Me.CheckBox1.VorgabeTyp = Belletra.Basis.Vorgaben.VorgabeType.Bool
+        Me.CheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
+        Me.CheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Bool
         '
         'Label4
         '
@@ -179,8 +179,8 @@ Partial Class AdrAnlegen
         Me.chkMehfachStart.VorgabeDefaultValue = "True"
         Me.chkMehfachStart.VorgabeInfoText = ""
         Me.chkMehfachStart.VorgabeKey = "AdrAnlegen_VisibleKontoVorgaben"
-        Me.chkMehfachStart.VorgabeRegistrySection = Belletra.Basis.Registry.RegistrySection.Basis
-        Me.chkMehfachStart.VorgabeTyp = Belletra.Basis.Vorgaben.VorgabeType.Bool
+        Me.chkMehfachStart.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Basis
+        Me.chkMehfachStart.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Bool
         '
         'AdrAnlegen
         '
@@ -188,9 +188,9 @@ Partial Class AdrAnlegen
         Me.ClientSize = New System.Drawing.Size(588, 415)
         Me.Controls.Add(Me.GroupBox2)
         Me.Name = "AdrAnlegen"
-        Me.BelletraFormAutoBackColorEnabled = False
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormAutoBackColorEnabled = False
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
@@ -201,12 +201,12 @@ Partial Class AdrAnlegen
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents VorgabeCheckBox1 As Belletra.Basis.Vorgaben.VorgabeCheckBox
-    Friend WithEvents VorgabeCheckBox2 As Belletra.Basis.Vorgaben.VorgabeCheckBox
+    Friend WithEvents VorgabeCheckBox1 As Quatero.Basis.Vorgaben.VorgabeCheckBox
+    Friend WithEvents VorgabeCheckBox2 As Quatero.Basis.Vorgaben.VorgabeCheckBox
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents CheckBox2 As Belletra.Basis.Vorgaben.VorgabeCheckBox
-    Friend WithEvents CheckBox1 As Belletra.Basis.Vorgaben.VorgabeCheckBox
+    Friend WithEvents CheckBox2 As Quatero.Basis.Vorgaben.VorgabeCheckBox
+    Friend WithEvents CheckBox1 As Quatero.Basis.Vorgaben.VorgabeCheckBox
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents chkMehfachStart As Belletra.Basis.Vorgaben.VorgabeCheckBox
+    Friend WithEvents chkMehfachStart As Quatero.Basis.Vorgaben.VorgabeCheckBox
 End Class

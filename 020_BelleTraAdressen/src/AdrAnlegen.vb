@@ -18,11 +18,11 @@ Public Class AdrAnlegen
         Public Sub VorgabenLesen()
             ' Each key and the True default must match the VorgabeKey and VorgabeDefaultValue of a
             ' check box in the designer, or this reader and the settings page disagree.
-            VisibleKontoVorgaben = belletra.Basis.Vorgaben.VorgabeBool.GetVorgabewert("AdrAnlegen_VisibleKontoVorgaben", True)
-            VisibleKontakt = belletra.Basis.Vorgaben.VorgabeBool.GetVorgabewert("AdrAnlegen_VisibleKontakt", True)
-            VisibleNotizen = belletra.Basis.Vorgaben.VorgabeBool.GetVorgabewert("AdrAnlegen_VisibleNotizen", True)
-            VisibleInteressen = belletra.Basis.Vorgaben.VorgabeBool.GetVorgabewert("AdrAnlegen_VisibleInteressen", True)
-            VisibleHyperlinks = belletra.Basis.Vorgaben.VorgabeBool.GetVorgabewert("AdrAnlegen_VisibleHyperlinks", True)
+            VisibleKontoVorgaben = Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("AdrAnlegen_VisibleKontoVorgaben", True)
+            VisibleKontakt = Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("AdrAnlegen_VisibleKontakt", True)
+            VisibleNotizen = Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("AdrAnlegen_VisibleNotizen", True)
+            VisibleInteressen = Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("AdrAnlegen_VisibleInteressen", True)
+            VisibleHyperlinks = Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("AdrAnlegen_VisibleHyperlinks", True)
 
         End Sub
 

@@ -1,16 +1,16 @@
 Imports System.ComponentModel
 Imports System.Drawing.Text
 Imports Belletra.Adressen.Allgemein
-Imports Belletra.Basis
+Imports Quatero.Basis
 Imports Belletra.Basis.Constants
-Imports BelleTra.Basis.Datentypen
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Forms
 Imports Belletra.Basis.Logging
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis.Registry
 Imports Belletra.Basis.Variables
-Imports Belletra.Basis.Vorgaben
+Imports Quatero.Basis.Vorgaben
 Imports Belletra.Export
-Imports BelleTra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 ''' <summary>
 ''' Fills the navigation tree of an address window, shows the header and detail panels for the
@@ -206,7 +206,7 @@ Public Class AdrBaum
                     MAText = VorgabeStr.GetVorgabewert("Alpha_MailEmpf_AdrNrPool", "", True)
                     Logging.Anlegen("Hinweis AdrNr Pool leert sich", LibrasModul.Adressen)
                     ' The No result belongs to the second button, "eMail an Zentrale".
-                    If BelletraMsgBox.Show("Es befinden sich noch " & Nummernkreise.AnzahlVerfügbareAlphaKundenNr & " Kundennummern im Adressnummernpool!", BelletraMsgBoxStyle.YesNo, "Ok", "eMail an Zentrale", "Adressnummernpool") = BelletraMsgBoxResult.No Then
+                    If EvrovanMsgBox.Show("Es befinden sich noch " & Nummernkreise.AnzahlVerfügbareAlphaKundenNr & " Kundennummern im Adressnummernpool!", EvrovanMsgBoxStyle.ButtonYesNo, "Ok", "eMail an Zentrale", "Adressnummernpool") = EvrovanMsgBoxResult.EvrovanNo Then
                         ' Sends through the built-in SMTP client only when both SMTP flags are on.
                         ' Otherwise a mailto link is opened with the shell's default mail program.
                         If GlobalVar.SMTPCLIENT_Aktiv AndAlso GlobalVar.SMTPCLIENT_LOCAL_SchnittstelleAktiv Then
@@ -1435,8 +1435,8 @@ Public Class AdrBaum
     Public Sub Löschen()
         If m_SelAdresse Is Nothing Then Exit Sub
 
-        If BelletraMsgBox.Show("Adresse " & m_SelAdresse.Nummer & " wirklich löschen?", BelletraMsgBoxStyle.DefButton2OK _
-                            Or BelletraMsgBoxStyle.Exclamation Or BelletraMsgBoxStyle.YesNo, "Löschen", "Nicht löschen", "Adressen", "AdrLöschen", "Bestätigung") = BelletraMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Adresse " & m_SelAdresse.Nummer & " wirklich löschen?", EvrovanMsgBoxStyle.DefButton2OK _
+                            Or EvrovanMsgBoxStyle.PictureExclamation Or EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Nicht löschen", "Adressen", "AdrLöschen", "Bestätigung") = EvrovanMsgBoxResult.EvrovanYes Then
             If m_SelAdresse.Löschen() = True Then
                 LetzteSuchAuswahlAnzeigen()
             End If
@@ -1565,7 +1565,7 @@ Public Class AdrBaum
                 End Try
             End If
         Else
-            Dim oWPF As New BelletraWpfAccessAufruf
+            Dim oWPF As New EvrovanWpfAccessAufruf
 
             oWPF.RunFunctionWithArgs("OpenKIS", m_SelAdresse.Nummer.ToString, "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚")
 
@@ -1631,11 +1631,11 @@ Public Class AdrBaum
             TargetAdr = Allgemein.Adresse.Suchen(m_Gruppe)
             If Not TargetAdr Is Nothing Then
                 If TargetAdr.Nummer = m_SelAdresse.Nummer And TargetAdr.Gruppe = m_SelAdresse.Gruppe Then
-                    BelletraMsgBox.Show("Quelladresse und Zieladresse sind identisch, zusammeführen nicht möglich.", BelletraMsgBoxStyle.OkOnly Or BelletraMsgBoxStyle.Critical)
+                    EvrovanMsgBox.Show("Quelladresse und Zieladresse sind identisch, zusammeführen nicht möglich.", EvrovanMsgBoxStyle.ButtonOKOnly Or EvrovanMsgBoxStyle.PictureCritical)
                     Exit Sub
                 Else
-                    If BelletraMsgBox.Show("Sie möchten die Adresse '" & m_SelAdresse.Nummer & " " & m_SelAdresse.SuchName & "' mit '" & TargetAdr.Nummer & " " & TargetAdr.SuchName & "' zusammenführen." & vbNewLine & "Hierbei gehen Teile der Adresse '" & TargetAdr.Nummer & " " & TargetAdr.SuchName & "' verloren", BelletraMsgBoxStyle.YesNo,
-                                             "Zusammenführen", "Nicht zusammenführen", "Adresse zusammenführen") = BelletraMsgBoxResult.Yes Then
+                    If EvrovanMsgBox.Show("Sie möchten die Adresse '" & m_SelAdresse.Nummer & " " & m_SelAdresse.SuchName & "' mit '" & TargetAdr.Nummer & " " & TargetAdr.SuchName & "' zusammenführen." & vbNewLine & "Hierbei gehen Teile der Adresse '" & TargetAdr.Nummer & " " & TargetAdr.SuchName & "' verloren", EvrovanMsgBoxStyle.ButtonYesNo,
+                                             "Zusammenführen", "Nicht zusammenführen", "Adresse zusammenführen") = EvrovanMsgBoxResult.EvrovanYes Then
                         Adresse.NummerÄndern(Adresse.NummerÄndernOption.AdressenZusammenführen, m_SelAdresse, New Adresse(TargetAdr.Nummer, TargetAdr.Gruppe), False)
                         LetzteSuchAuswahlAnzeigen()
                     End If

@@ -1,5 +1,5 @@
-Imports BelleTra.Basis.Datentypen
-Imports BelleTra.Basis.Datenbank
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datenbank
 
 Public Class AdrBestInfo
 
@@ -8,7 +8,7 @@ Public Class AdrBestInfo
     Sub New()
         ' True lists the newest order first. New entries are then inserted at position 1 instead
         ' of appended.
-        m_BestHistorieUmgekehrt = Basis.Vorgaben.VorgabeStr.GetVorgabewert("Besthistorie_letztZuerst", False)
+        m_BestHistorieUmgekehrt = Quatero.Basis.Vorgaben.VorgabeStr.GetVorgabewert("Besthistorie_letztZuerst", False)
     End Sub
 
     Sub GetListe_Bestellverfolgung( _

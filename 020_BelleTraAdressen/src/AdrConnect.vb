@@ -1,6 +1,6 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Registry
 Imports Microsoft.Office.Interop
 Imports BelleTra.Adressen.Allgemein
 

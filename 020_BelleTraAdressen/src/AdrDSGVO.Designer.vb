@@ -1,4 +1,4 @@
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrDSGVO
@@ -24,19 +24,19 @@ Partial Class AdrDSGVO
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Dim BelletraDataGridViewDefaultColumn1 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn2 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn3 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn4 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn5 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn6 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn7 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn8 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn1 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn2 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn3 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn4 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn5 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn6 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn7 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn8 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrDSGVO))
         Me.TabControl1 = New System.Windows.Forms.TabControl()
         Me.tabLoeschen = New System.Windows.Forms.TabPage()
         Me.grpStapelGefunden = New System.Windows.Forms.GroupBox()
-        Me.grdKunden = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.grdKunden = New Quatero.Controls.EvrovanDataGridView()
         Me.clmNummer = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clmName = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clmName2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -47,30 +47,30 @@ Partial Class AdrDSGVO
         Me.cmlAnzBestellungen = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clmAnzKasse = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.AnzAbo = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.btnNurPruefung = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnNurPruefung = New Quatero.Controls.EvrovanButton()
         Me.lblAktDatum = New System.Windows.Forms.Label()
-        Me.tbxDatumSystem = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.btnLoeschen = New Belletra.Basis.Controls.BelletraButton()
+        Me.tbxDatumSystem = New Quatero.Controls.EvrovanTextBox()
+        Me.btnLoeschen = New Quatero.Controls.EvrovanButton()
         Me.grpAnzeigeLöschInfo = New System.Windows.Forms.GroupBox()
-        Me.tbxDatenInfo_Loeschen = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.tbxDatenInfo_Loeschen = New Quatero.Controls.EvrovanTextBox()
         Me.grpStapelLöschen = New System.Windows.Forms.GroupBox()
         Me.chkStapelAktiv = New System.Windows.Forms.CheckBox()
-        Me.grpStapelLoeschen = New Belletra.Basis.Controls.BelletraGroupBox()
-        Me.rdbOhneUmsatz_10 = New Belletra.Basis.Controls.BelletraRadioButton()
-        Me.rdbOhneUmsatz_3 = New Belletra.Basis.Controls.BelletraRadioButton()
-        Me.rdbOhneUmsatz_2 = New Belletra.Basis.Controls.BelletraRadioButton()
-        Me.rdbOhneUmsatz_1 = New Belletra.Basis.Controls.BelletraRadioButton()
+        Me.grpStapelLoeschen = New Quatero.Controls.EvrovanGroupBox()
+        Me.rdbOhneUmsatz_10 = New Quatero.Controls.EvrovanRadioButton()
+        Me.rdbOhneUmsatz_3 = New Quatero.Controls.EvrovanRadioButton()
+        Me.rdbOhneUmsatz_2 = New Quatero.Controls.EvrovanRadioButton()
+        Me.rdbOhneUmsatz_1 = New Quatero.Controls.EvrovanRadioButton()
         Me.grpEinzel = New System.Windows.Forms.GroupBox()
-        Me.btnKundeSuchen = New Belletra.Basis.Controls.BelletraButton()
-        Me.tbxKundeDaten = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.btnKundeSuchen = New Quatero.Controls.EvrovanButton()
+        Me.tbxKundeDaten = New Quatero.Controls.EvrovanTextBox()
         Me.Label14 = New System.Windows.Forms.Label()
         Me.tabKundenInfo = New System.Windows.Forms.TabPage()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
-        Me.tbxDatenInfo_Datei = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.btnDateiErzeugen = New Belletra.Basis.Controls.BelletraButton()
+        Me.tbxDatenInfo_Datei = New Quatero.Controls.EvrovanTextBox()
+        Me.btnDateiErzeugen = New Quatero.Controls.EvrovanButton()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.btnKundeSuchen_Infos = New Belletra.Basis.Controls.BelletraButton()
-        Me.tbxKundeDaten_Infos = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.btnKundeSuchen_Infos = New Quatero.Controls.EvrovanButton()
+        Me.tbxKundeDaten_Infos = New Quatero.Controls.EvrovanTextBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.TabControl1.SuspendLayout()
         Me.tabLoeschen.SuspendLayout()
@@ -142,42 +142,42 @@ Partial Class AdrDSGVO
         Me.grdKunden.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdKunden.Size = New System.Drawing.Size(924, 170)
         Me.grdKunden.TabIndex = 59
-        Me.grdKunden.BelletraDGVColsNotInvisible = Nothing
+        Me.grdKunden.EvrovanDGVColsNotInvisible = Nothing
         BelletraDataGridViewDefaultColumn1.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn1.Name = "Position"
         BelletraDataGridViewDefaultColumn1.Width = 35
-        Me.grdKunden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
+        Me.grdKunden.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
         BelletraDataGridViewDefaultColumn2.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn2.Name = "ISBN"
-        Me.grdKunden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
+        Me.grdKunden.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
         BelletraDataGridViewDefaultColumn3.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn3.Name = "Matchcode"
-        Me.grdKunden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
+        Me.grdKunden.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
         BelletraDataGridViewDefaultColumn4.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn4.Name = "Stück"
         BelletraDataGridViewDefaultColumn4.Width = 40
-        Me.grdKunden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
+        Me.grdKunden.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
         BelletraDataGridViewDefaultColumn5.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn5.Name = "Preis"
         BelletraDataGridViewDefaultColumn5.Width = 40
-        Me.grdKunden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
+        Me.grdKunden.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
         BelletraDataGridViewDefaultColumn6.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn6.Name = "Gesamt"
         BelletraDataGridViewDefaultColumn6.Width = 50
-        Me.grdKunden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
+        Me.grdKunden.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
         BelletraDataGridViewDefaultColumn7.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn7.Name = "LaufendeNummer"
         BelletraDataGridViewDefaultColumn7.Visible = False
         BelletraDataGridViewDefaultColumn7.Width = 40
-        Me.grdKunden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn7)
+        Me.grdKunden.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn7)
         BelletraDataGridViewDefaultColumn8.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn8.Name = "Kopfnummer"
         BelletraDataGridViewDefaultColumn8.Visible = False
         BelletraDataGridViewDefaultColumn8.Width = 40
-        Me.grdKunden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn8)
-        Me.grdKunden.BelletraDGVEditColumns = Nothing
-        Me.grdKunden.BelletraDGVRegistryKey = "ADR_Details_Kasse_PosDaten1"
-        Me.grdKunden.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.LastCellAnyMerkeAlleStandard
+        Me.grdKunden.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn8)
+        Me.grdKunden.EvrovanDGVEditColumns = Nothing
+        Me.grdKunden.EvrovanDGVRegistryKey = "ADR_Details_Kasse_PosDaten1"
+        Me.grdKunden.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.LastCellAnyMerkeAlleStandard
         '
         'clmNummer
         '
@@ -262,9 +262,9 @@ Partial Class AdrDSGVO
         Me.btnNurPruefung.Belletra_BorderRadius = 0
         Me.btnNurPruefung.Belletra_BorderSize = 1
         Me.btnNurPruefung.Belletra_UseCustomFlatDesign = False
-        Me.btnNurPruefung.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnNurPruefung.BelletraClickOnEnter = False
-        Me.btnNurPruefung.BelletraImageKey = "Hilfe"
+        Me.btnNurPruefung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnNurPruefung.EvrovanClickOnEnter = False
+        Me.btnNurPruefung.EvrovanImageKey = "Hilfe"
         '
         'lblAktDatum
         '
@@ -288,16 +288,16 @@ Partial Class AdrDSGVO
         Me.tbxDatumSystem.ReadOnly = True
         Me.tbxDatumSystem.Size = New System.Drawing.Size(237, 32)
         Me.tbxDatumSystem.TabIndex = 54
-        Me.tbxDatumSystem.BelletraDataBoundProzentBox = False
-        Me.tbxDatumSystem.BelletraFormatEnabled = False
-        Me.tbxDatumSystem.BelletraFormatString = "#,##0.00"
-        Me.tbxDatumSystem.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraFormatDecimal
-        Me.tbxDatumSystem.BelletraOnFocusCursorOnTextEnd = False
-        Me.tbxDatumSystem.BelletraOnFocusTextSelected = False
-        Me.tbxDatumSystem.BelletraProzentAusgabeAktivieren = False
-        Me.tbxDatumSystem.BelletraProzentText = "0,00000"
-        Me.tbxDatumSystem.BelletraSetDefaultValue = True
-        Me.tbxDatumSystem.BelletraWinContextMenuEnabled = True
+        Me.tbxDatumSystem.EvrovanDataBoundProzentBox = False
+        Me.tbxDatumSystem.EvrovanFormatEnabled = False
+        Me.tbxDatumSystem.EvrovanFormatString = "#,##0.00"
+        Me.tbxDatumSystem.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.tbxDatumSystem.EvrovanOnFocusCursorOnTextEnd = False
+        Me.tbxDatumSystem.EvrovanOnFocusTextSelected = False
+        Me.tbxDatumSystem.EvrovanProzentAusgabeAktivieren = False
+        Me.tbxDatumSystem.EvrovanProzentText = "0,00000"
+        Me.tbxDatumSystem.EvrovanSetDefaultValue = True
+        Me.tbxDatumSystem.EvrovanWinContextMenuEnabled = True
         '
         'btnLoeschen
         '
@@ -322,9 +322,9 @@ Partial Class AdrDSGVO
         Me.btnLoeschen.Belletra_BorderRadius = 0
         Me.btnLoeschen.Belletra_BorderSize = 1
         Me.btnLoeschen.Belletra_UseCustomFlatDesign = False
-        Me.btnLoeschen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnLoeschen.BelletraClickOnEnter = False
-        Me.btnLoeschen.BelletraImageKey = "Minus"
+        Me.btnLoeschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnLoeschen.EvrovanClickOnEnter = False
+        Me.btnLoeschen.EvrovanImageKey = "Minus"
         '
         'grpAnzeigeLöschInfo
         '
@@ -350,16 +350,16 @@ Partial Class AdrDSGVO
         Me.tbxDatenInfo_Loeschen.ScrollBars = System.Windows.Forms.ScrollBars.Both
         Me.tbxDatenInfo_Loeschen.Size = New System.Drawing.Size(394, 347)
         Me.tbxDatenInfo_Loeschen.TabIndex = 54
-        Me.tbxDatenInfo_Loeschen.BelletraDataBoundProzentBox = False
-        Me.tbxDatenInfo_Loeschen.BelletraFormatEnabled = False
-        Me.tbxDatenInfo_Loeschen.BelletraFormatString = "#,##0.00"
-        Me.tbxDatenInfo_Loeschen.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraFormatDecimal
-        Me.tbxDatenInfo_Loeschen.BelletraOnFocusCursorOnTextEnd = False
-        Me.tbxDatenInfo_Loeschen.BelletraOnFocusTextSelected = False
-        Me.tbxDatenInfo_Loeschen.BelletraProzentAusgabeAktivieren = False
-        Me.tbxDatenInfo_Loeschen.BelletraProzentText = "0,00000"
-        Me.tbxDatenInfo_Loeschen.BelletraSetDefaultValue = True
-        Me.tbxDatenInfo_Loeschen.BelletraWinContextMenuEnabled = True
+        Me.tbxDatenInfo_Loeschen.EvrovanDataBoundProzentBox = False
+        Me.tbxDatenInfo_Loeschen.EvrovanFormatEnabled = False
+        Me.tbxDatenInfo_Loeschen.EvrovanFormatString = "#,##0.00"
+        Me.tbxDatenInfo_Loeschen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.tbxDatenInfo_Loeschen.EvrovanOnFocusCursorOnTextEnd = False
+        Me.tbxDatenInfo_Loeschen.EvrovanOnFocusTextSelected = False
+        Me.tbxDatenInfo_Loeschen.EvrovanProzentAusgabeAktivieren = False
+        Me.tbxDatenInfo_Loeschen.EvrovanProzentText = "0,00000"
+        Me.tbxDatenInfo_Loeschen.EvrovanSetDefaultValue = True
+        Me.tbxDatenInfo_Loeschen.EvrovanWinContextMenuEnabled = True
         '
         'grpStapelLöschen
         '
@@ -396,7 +396,7 @@ Partial Class AdrDSGVO
         Me.grpStapelLoeschen.TabIndex = 0
         Me.grpStapelLoeschen.TabStop = False
         Me.grpStapelLoeschen.Text = "Lösche alle Kunden  ohne Umsatz ..."
-        Me.grpStapelLoeschen.BelletraScalingEnabled = True
+        Me.grpStapelLoeschen.EvrovanScalingEnabled = True
         '
         'rdbOhneUmsatz_10
         '
@@ -408,7 +408,7 @@ Partial Class AdrDSGVO
         Me.rdbOhneUmsatz_10.TabStop = True
         Me.rdbOhneUmsatz_10.Text = "länger als 10 (steuerliche Aufbewahrungszeit) Jahre"
         Me.rdbOhneUmsatz_10.UseVisualStyleBackColor = True
-        Me.rdbOhneUmsatz_10.BelletraRadionButtonValue = CType(4, Long)
+        Me.rdbOhneUmsatz_10.EvrovanRadionButtonValue = CType(4, Long)
         '
         'rdbOhneUmsatz_3
         '
@@ -420,7 +420,7 @@ Partial Class AdrDSGVO
         Me.rdbOhneUmsatz_3.TabStop = True
         Me.rdbOhneUmsatz_3.Text = "länger als 3 Jahre"
         Me.rdbOhneUmsatz_3.UseVisualStyleBackColor = True
-        Me.rdbOhneUmsatz_3.BelletraRadionButtonValue = CType(3, Long)
+        Me.rdbOhneUmsatz_3.EvrovanRadionButtonValue = CType(3, Long)
         '
         'rdbOhneUmsatz_2
         '
@@ -432,7 +432,7 @@ Partial Class AdrDSGVO
         Me.rdbOhneUmsatz_2.TabStop = True
         Me.rdbOhneUmsatz_2.Text = "länger als 2 Jahre"
         Me.rdbOhneUmsatz_2.UseVisualStyleBackColor = True
-        Me.rdbOhneUmsatz_2.BelletraRadionButtonValue = CType(2, Long)
+        Me.rdbOhneUmsatz_2.EvrovanRadionButtonValue = CType(2, Long)
         '
         'rdbOhneUmsatz_1
         '
@@ -444,7 +444,7 @@ Partial Class AdrDSGVO
         Me.rdbOhneUmsatz_1.TabStop = True
         Me.rdbOhneUmsatz_1.Text = "länger als 1 Jahr"
         Me.rdbOhneUmsatz_1.UseVisualStyleBackColor = True
-        Me.rdbOhneUmsatz_1.BelletraRadionButtonValue = CType(1, Long)
+        Me.rdbOhneUmsatz_1.EvrovanRadionButtonValue = CType(1, Long)
         '
         'grpEinzel
         '
@@ -479,9 +479,9 @@ Partial Class AdrDSGVO
         Me.btnKundeSuchen.Belletra_BorderRadius = 0
         Me.btnKundeSuchen.Belletra_BorderSize = 1
         Me.btnKundeSuchen.Belletra_UseCustomFlatDesign = False
-        Me.btnKundeSuchen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnKundeSuchen.BelletraClickOnEnter = False
-        Me.btnKundeSuchen.BelletraImageKey = "Suchen"
+        Me.btnKundeSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnKundeSuchen.EvrovanClickOnEnter = False
+        Me.btnKundeSuchen.EvrovanImageKey = "Suchen"
         '
         'tbxKundeDaten
         '
@@ -492,16 +492,16 @@ Partial Class AdrDSGVO
         Me.tbxKundeDaten.ScrollBars = System.Windows.Forms.ScrollBars.Both
         Me.tbxKundeDaten.Size = New System.Drawing.Size(334, 121)
         Me.tbxKundeDaten.TabIndex = 51
-        Me.tbxKundeDaten.BelletraDataBoundProzentBox = False
-        Me.tbxKundeDaten.BelletraFormatEnabled = False
-        Me.tbxKundeDaten.BelletraFormatString = "#,##0.00"
-        Me.tbxKundeDaten.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraFormatDecimal
-        Me.tbxKundeDaten.BelletraOnFocusCursorOnTextEnd = False
-        Me.tbxKundeDaten.BelletraOnFocusTextSelected = False
-        Me.tbxKundeDaten.BelletraProzentAusgabeAktivieren = False
-        Me.tbxKundeDaten.BelletraProzentText = "0,00000"
-        Me.tbxKundeDaten.BelletraSetDefaultValue = True
-        Me.tbxKundeDaten.BelletraWinContextMenuEnabled = True
+        Me.tbxKundeDaten.EvrovanDataBoundProzentBox = False
+        Me.tbxKundeDaten.EvrovanFormatEnabled = False
+        Me.tbxKundeDaten.EvrovanFormatString = "#,##0.00"
+        Me.tbxKundeDaten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.tbxKundeDaten.EvrovanOnFocusCursorOnTextEnd = False
+        Me.tbxKundeDaten.EvrovanOnFocusTextSelected = False
+        Me.tbxKundeDaten.EvrovanProzentAusgabeAktivieren = False
+        Me.tbxKundeDaten.EvrovanProzentText = "0,00000"
+        Me.tbxKundeDaten.EvrovanSetDefaultValue = True
+        Me.tbxKundeDaten.EvrovanWinContextMenuEnabled = True
         '
         'Label14
         '
@@ -549,16 +549,16 @@ Partial Class AdrDSGVO
         Me.tbxDatenInfo_Datei.ScrollBars = System.Windows.Forms.ScrollBars.Both
         Me.tbxDatenInfo_Datei.Size = New System.Drawing.Size(814, 436)
         Me.tbxDatenInfo_Datei.TabIndex = 54
-        Me.tbxDatenInfo_Datei.BelletraDataBoundProzentBox = False
-        Me.tbxDatenInfo_Datei.BelletraFormatEnabled = False
-        Me.tbxDatenInfo_Datei.BelletraFormatString = "#,##0.00"
-        Me.tbxDatenInfo_Datei.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraFormatDecimal
-        Me.tbxDatenInfo_Datei.BelletraOnFocusCursorOnTextEnd = False
-        Me.tbxDatenInfo_Datei.BelletraOnFocusTextSelected = False
-        Me.tbxDatenInfo_Datei.BelletraProzentAusgabeAktivieren = False
-        Me.tbxDatenInfo_Datei.BelletraProzentText = "0,00000"
-        Me.tbxDatenInfo_Datei.BelletraSetDefaultValue = True
-        Me.tbxDatenInfo_Datei.BelletraWinContextMenuEnabled = True
+        Me.tbxDatenInfo_Datei.EvrovanDataBoundProzentBox = False
+        Me.tbxDatenInfo_Datei.EvrovanFormatEnabled = False
+        Me.tbxDatenInfo_Datei.EvrovanFormatString = "#,##0.00"
+        Me.tbxDatenInfo_Datei.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.tbxDatenInfo_Datei.EvrovanOnFocusCursorOnTextEnd = False
+        Me.tbxDatenInfo_Datei.EvrovanOnFocusTextSelected = False
+        Me.tbxDatenInfo_Datei.EvrovanProzentAusgabeAktivieren = False
+        Me.tbxDatenInfo_Datei.EvrovanProzentText = "0,00000"
+        Me.tbxDatenInfo_Datei.EvrovanSetDefaultValue = True
+        Me.tbxDatenInfo_Datei.EvrovanWinContextMenuEnabled = True
         '
         'btnDateiErzeugen
         '
@@ -584,9 +584,9 @@ Partial Class AdrDSGVO
         Me.btnDateiErzeugen.Belletra_BorderRadius = 0
         Me.btnDateiErzeugen.Belletra_BorderSize = 1
         Me.btnDateiErzeugen.Belletra_UseCustomFlatDesign = False
-        Me.btnDateiErzeugen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnDateiErzeugen.BelletraClickOnEnter = False
-        Me.btnDateiErzeugen.BelletraImageKey = "Speichern"
+        Me.btnDateiErzeugen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnDateiErzeugen.EvrovanClickOnEnter = False
+        Me.btnDateiErzeugen.EvrovanImageKey = "Speichern"
         '
         'GroupBox2
         '
@@ -620,9 +620,9 @@ Partial Class AdrDSGVO
         Me.btnKundeSuchen_Infos.Belletra_BorderRadius = 0
         Me.btnKundeSuchen_Infos.Belletra_BorderSize = 1
         Me.btnKundeSuchen_Infos.Belletra_UseCustomFlatDesign = False
-        Me.btnKundeSuchen_Infos.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnKundeSuchen_Infos.BelletraClickOnEnter = False
-        Me.btnKundeSuchen_Infos.BelletraImageKey = "Suchen"
+        Me.btnKundeSuchen_Infos.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnKundeSuchen_Infos.EvrovanClickOnEnter = False
+        Me.btnKundeSuchen_Infos.EvrovanImageKey = "Suchen"
         '
         'tbxKundeDaten_Infos
         '
@@ -633,16 +633,16 @@ Partial Class AdrDSGVO
         Me.tbxKundeDaten_Infos.ScrollBars = System.Windows.Forms.ScrollBars.Both
         Me.tbxKundeDaten_Infos.Size = New System.Drawing.Size(646, 151)
         Me.tbxKundeDaten_Infos.TabIndex = 51
-        Me.tbxKundeDaten_Infos.BelletraDataBoundProzentBox = False
-        Me.tbxKundeDaten_Infos.BelletraFormatEnabled = False
-        Me.tbxKundeDaten_Infos.BelletraFormatString = "#,##0.00"
-        Me.tbxKundeDaten_Infos.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraFormatDecimal
-        Me.tbxKundeDaten_Infos.BelletraOnFocusCursorOnTextEnd = False
-        Me.tbxKundeDaten_Infos.BelletraOnFocusTextSelected = False
-        Me.tbxKundeDaten_Infos.BelletraProzentAusgabeAktivieren = False
-        Me.tbxKundeDaten_Infos.BelletraProzentText = "0,00000"
-        Me.tbxKundeDaten_Infos.BelletraSetDefaultValue = True
-        Me.tbxKundeDaten_Infos.BelletraWinContextMenuEnabled = True
+        Me.tbxKundeDaten_Infos.EvrovanDataBoundProzentBox = False
+        Me.tbxKundeDaten_Infos.EvrovanFormatEnabled = False
+        Me.tbxKundeDaten_Infos.EvrovanFormatString = "#,##0.00"
+        Me.tbxKundeDaten_Infos.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.tbxKundeDaten_Infos.EvrovanOnFocusCursorOnTextEnd = False
+        Me.tbxKundeDaten_Infos.EvrovanOnFocusTextSelected = False
+        Me.tbxKundeDaten_Infos.EvrovanProzentAusgabeAktivieren = False
+        Me.tbxKundeDaten_Infos.EvrovanProzentText = "0,00000"
+        Me.tbxKundeDaten_Infos.EvrovanSetDefaultValue = True
+        Me.tbxKundeDaten_Infos.EvrovanWinContextMenuEnabled = True
         '
         'Label1
         '
@@ -685,31 +685,31 @@ Partial Class AdrDSGVO
     Friend WithEvents TabControl1 As TabControl
     Friend WithEvents tabLoeschen As TabPage
     Friend WithEvents tabKundenInfo As TabPage
-    Friend WithEvents tbxKundeDaten As Controls.BelletraTextBox
+    Friend WithEvents tbxKundeDaten As Quatero.Controls.EvrovanTextBox
     Friend WithEvents grpEinzel As GroupBox
     Friend WithEvents grpStapelLöschen As GroupBox
-    Friend WithEvents grpStapelLoeschen As Controls.BelletraGroupBox
-    Friend WithEvents rdbOhneUmsatz_10 As Controls.BelletraRadioButton
-    Friend WithEvents rdbOhneUmsatz_3 As Controls.BelletraRadioButton
-    Friend WithEvents rdbOhneUmsatz_2 As Controls.BelletraRadioButton
-    Friend WithEvents rdbOhneUmsatz_1 As Controls.BelletraRadioButton
-    Friend WithEvents btnKundeSuchen As Controls.BelletraButton
+    Friend WithEvents grpStapelLoeschen As Quatero.Controls.EvrovanGroupBox
+    Friend WithEvents rdbOhneUmsatz_10 As Quatero.Controls.EvrovanRadioButton
+    Friend WithEvents rdbOhneUmsatz_3 As Quatero.Controls.EvrovanRadioButton
+    Friend WithEvents rdbOhneUmsatz_2 As Quatero.Controls.EvrovanRadioButton
+    Friend WithEvents rdbOhneUmsatz_1 As Quatero.Controls.EvrovanRadioButton
+    Friend WithEvents btnKundeSuchen As Quatero.Controls.EvrovanButton
     Friend WithEvents grpAnzeigeLöschInfo As GroupBox
-    Friend WithEvents tbxDatenInfo_Loeschen As Controls.BelletraTextBox
-    Friend WithEvents btnLoeschen As Controls.BelletraButton
+    Friend WithEvents tbxDatenInfo_Loeschen As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents btnLoeschen As Quatero.Controls.EvrovanButton
     Friend WithEvents GroupBox2 As GroupBox
-    Friend WithEvents btnKundeSuchen_Infos As Controls.BelletraButton
-    Friend WithEvents tbxKundeDaten_Infos As Controls.BelletraTextBox
+    Friend WithEvents btnKundeSuchen_Infos As Quatero.Controls.EvrovanButton
+    Friend WithEvents tbxKundeDaten_Infos As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label1 As Label
     Friend WithEvents chkStapelAktiv As CheckBox
-    Friend WithEvents btnDateiErzeugen As Controls.BelletraButton
+    Friend WithEvents btnDateiErzeugen As Quatero.Controls.EvrovanButton
     Friend WithEvents GroupBox3 As GroupBox
-    Friend WithEvents tbxDatenInfo_Datei As Controls.BelletraTextBox
+    Friend WithEvents tbxDatenInfo_Datei As Quatero.Controls.EvrovanTextBox
     Friend WithEvents lblAktDatum As Label
-    Friend WithEvents tbxDatumSystem As Controls.BelletraTextBox
+    Friend WithEvents tbxDatumSystem As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label14 As Label
-    Friend WithEvents btnNurPruefung As Controls.BelletraButton
-    Friend WithEvents grdKunden As Controls.BelletraDataGridView
+    Friend WithEvents btnNurPruefung As Quatero.Controls.EvrovanButton
+    Friend WithEvents grdKunden As Quatero.Controls.EvrovanDataGridView
     Friend WithEvents clmNummer As DataGridViewTextBoxColumn
     Friend WithEvents clmName As DataGridViewTextBoxColumn
     Friend WithEvents clmName2 As DataGridViewTextBoxColumn

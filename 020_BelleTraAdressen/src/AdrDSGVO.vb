@@ -1,9 +1,9 @@
 Imports BelleTra.Adressen.Allgemein
 Imports BelleTra.Adressen.Allgemein.AdrConnect
-Imports Belletra.Basis
-Imports Belletra.Basis.App
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis
+Imports Quatero.Basis.App
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Forms
 
 Public Class AdrDSGVO
 
@@ -21,7 +21,7 @@ Public Class AdrDSGVO
     ''' With AlleKundenDaten, contact, bank and tax fields are added; Mitgliedsnummer appears only
     ''' when it is not empty.
     ''' </summary>
-    Private Sub adrAnzeige(ByVal adrs As Allgemein.Adresse, ByVal tbx As Controls.BelletraTextBox, Optional ByVal AlleKundenDaten As Boolean = False)
+    Private Sub adrAnzeige(ByVal adrs As Allgemein.Adresse, ByVal tbx As Quatero.Controls.EvrovanTextBox, Optional ByVal AlleKundenDaten As Boolean = False)
         Dim text As String = ""
 
         text = "Nummer: " + adrs.Nummer.ToString + vbNewLine
@@ -106,7 +106,7 @@ Public Class AdrDSGVO
         End If
     End Sub
 
-    Private Sub DatenInfoKummuliert(ByVal tbx As Controls.BelletraTextBox)
+    Private Sub DatenInfoKummuliert(ByVal tbx As Quatero.Controls.EvrovanTextBox)
 
         Try
             ' In single mode both Nummer and Gruppe must be non-zero; in batch mode they are
@@ -177,7 +177,7 @@ Public Class AdrDSGVO
     End Function
 
 
-    Private Sub DatenLöschen(ByVal NurPrüfen As Boolean, ByVal tbx As Controls.BelletraTextBox)
+    Private Sub DatenLöschen(ByVal NurPrüfen As Boolean, ByVal tbx As Quatero.Controls.EvrovanTextBox)
         Try
             If ((loeschen_Nummer = 0 OrElse loeschen_Gruppe = 0) And Not chkStapelAktiv.Checked) OrElse Not IsDate(loeschen_VonDatum) OrElse loeschen_VonDatum < CDate("01.01.1990") Then
                 MsgBox("Bitte geben Sie einen Kunden und den Zeitraum an")
@@ -188,16 +188,16 @@ Public Class AdrDSGVO
             If NurPrüfen Then
                 ok = True
             Else
-                ok = BelletraMsgBox.Show("ACHTUNG - Sie habe sich für das Löschen von Daten entschieden. Dieser Vorgang kann nicht rückgängig gemacht werden",
-                                        BelletraMsgBoxStyle.YesNo, "JA -Daten LÖSCHEN", "NEIN - Abbrechen", "Daten löschen") = BelletraMsgBoxResult.Yes
+                ok = EvrovanMsgBox.Show("ACHTUNG - Sie habe sich für das Löschen von Daten entschieden. Dieser Vorgang kann nicht rückgängig gemacht werden",
+                                        EvrovanMsgBoxStyle.ButtonYesNo, "JA -Daten LÖSCHEN", "NEIN - Abbrechen", "Daten löschen") = EvrovanMsgBoxResult.EvrovanYes
                 If ok Then
-                    ok = BelletraMsgBox.Show("Bitte erstellen Sie vor diesem Vorgang eine aktuelle Datensicherung, sollten Sie keine aktuelle Sicherung haben, jetzt abbrechen",
-                                            BelletraMsgBoxStyle.YesNo, "JA - Sicherung vorhanden", "NEIN - Abbrechen", "Datensicherung") = BelletraMsgBoxResult.Yes
+                    ok = EvrovanMsgBox.Show("Bitte erstellen Sie vor diesem Vorgang eine aktuelle Datensicherung, sollten Sie keine aktuelle Sicherung haben, jetzt abbrechen",
+                                            EvrovanMsgBoxStyle.ButtonYesNo, "JA - Sicherung vorhanden", "NEIN - Abbrechen", "Datensicherung") = EvrovanMsgBoxResult.EvrovanYes
                     If ok Then
                         ' A No here does not leave the method; ok stays False and the whole
                         ' deletion block below is skipped.
-                        ok = BelletraMsgBox.Show("Letzte Chance (nein, es kommt keine weitere Frage mehr)",
-                                                BelletraMsgBoxStyle.YesNo, "JA - die Daten löschen", "NEIN - Abbrechen", "Datensicherung") = BelletraMsgBoxResult.Yes
+                        ok = EvrovanMsgBox.Show("Letzte Chance (nein, es kommt keine weitere Frage mehr)",
+                                                EvrovanMsgBoxStyle.ButtonYesNo, "JA - die Daten löschen", "NEIN - Abbrechen", "Datensicherung") = EvrovanMsgBoxResult.EvrovanYes
                     Else
                         Exit Sub
                     End If

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrDetailsBonitaetsgruppen
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -21,18 +21,18 @@ Partial Class AdrDetailsBonitaetsgruppen
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrDetailsBonitaetsgruppen))
-        Dim BelletraDataGridViewDefaultColumn1 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn2 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn3 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn4 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn5 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn6 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn1 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn2 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn3 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn4 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn5 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn6 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.bNavHyperlinks = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavHyperlinks = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.BindingNavigatorDeleteItem = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.grdBonitaetsAmpel = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.BindingNavigatorDeleteItem = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.grdBonitaetsAmpel = New Quatero.Controls.EvrovanDataGridView()
         Me.Stufe = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Bezeichnung = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Ampelfarbe = New System.Windows.Forms.DataGridViewComboBoxColumn()
@@ -40,8 +40,8 @@ Partial Class AdrDetailsBonitaetsgruppen
         Me.btnEnabledStatus = New System.Windows.Forms.Button()
         Me.bsHyperlinks = New System.Windows.Forms.BindingSource(Me.components)
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
-        Me.btnSpeichern = New Belletra.Basis.Controls.BelletraButton()
-        Me.BelletraButton1 = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnSpeichern = New Quatero.Controls.EvrovanButton()
+        Me.BelletraButton1 = New Quatero.Controls.EvrovanButton()
         Me.GroupBox1.SuspendLayout()
         CType(Me.bNavHyperlinks, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.bNavHyperlinks.SuspendLayout()
@@ -106,7 +106,7 @@ Partial Class AdrDetailsBonitaetsgruppen
         Me.BindingNavigatorDeleteItem.Name = "BindingNavigatorDeleteItem"
         Me.BindingNavigatorDeleteItem.Size = New System.Drawing.Size(23, 22)
         Me.BindingNavigatorDeleteItem.Text = "Löschen"
-        Me.BindingNavigatorDeleteItem.BelletraImageKey = "Minus"
+        Me.BindingNavigatorDeleteItem.EvrovanImageKey = "Minus"
         '
         'grdBonitaetsAmpel
         '
@@ -126,7 +126,7 @@ Partial Class AdrDetailsBonitaetsgruppen
         Me.grdBonitaetsAmpel.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdBonitaetsAmpel.Size = New System.Drawing.Size(537, 201)
         Me.grdBonitaetsAmpel.TabIndex = 0
-        Me.grdBonitaetsAmpel.BelletraDGVColsNotInvisible = Nothing
+        Me.grdBonitaetsAmpel.EvrovanDGVColsNotInvisible = Nothing
         BelletraDataGridViewDefaultColumn1.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn1.Name = "colLinkID"
         BelletraDataGridViewDefaultColumn1.Visible = False
@@ -145,17 +145,17 @@ Partial Class AdrDetailsBonitaetsgruppen
         BelletraDataGridViewDefaultColumn6.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn6.Name = "colButtonAuswahlFolder"
         BelletraDataGridViewDefaultColumn6.Width = 28
-        Me.grdBonitaetsAmpel.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
-        Me.grdBonitaetsAmpel.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
-        Me.grdBonitaetsAmpel.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
-        Me.grdBonitaetsAmpel.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
-        Me.grdBonitaetsAmpel.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
-        Me.grdBonitaetsAmpel.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
-        Me.grdBonitaetsAmpel.BelletraDGVEditColumns = Nothing
-        Me.grdBonitaetsAmpel.BelletraDGVRegistryKey = "AdrDetailsHyperlinks_grdHyperlinks"
-        Me.grdBonitaetsAmpel.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.BelletraDGVSaveColumnWidth
-        Me.grdBonitaetsAmpel.BelletraDGVShowColumnsMenue = False
-        Me.grdBonitaetsAmpel.BelletraEnableSystemContextMenu = False
+        Me.grdBonitaetsAmpel.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
+        Me.grdBonitaetsAmpel.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
+        Me.grdBonitaetsAmpel.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
+        Me.grdBonitaetsAmpel.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
+        Me.grdBonitaetsAmpel.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
+        Me.grdBonitaetsAmpel.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
+        Me.grdBonitaetsAmpel.EvrovanDGVEditColumns = Nothing
+        Me.grdBonitaetsAmpel.EvrovanDGVRegistryKey = "AdrDetailsHyperlinks_grdHyperlinks"
+        Me.grdBonitaetsAmpel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.BelletraDGVSaveColumnWidth
+        Me.grdBonitaetsAmpel.EvrovanDGVShowColumnsMenue = False
+        Me.grdBonitaetsAmpel.EvrovanEnableSystemContextMenu = False
         '
         'Stufe
         '
@@ -227,9 +227,9 @@ Partial Class AdrDetailsBonitaetsgruppen
         Me.btnSpeichern.Belletra_BorderRadius = 0
         Me.btnSpeichern.Belletra_BorderSize = 1
         Me.btnSpeichern.Belletra_UseCustomFlatDesign = False
-        Me.btnSpeichern.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Mittel_24
-        Me.btnSpeichern.BelletraClickOnEnter = False
-        Me.btnSpeichern.BelletraImageKey = "Speichern"
+        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel_24
+        Me.btnSpeichern.EvrovanClickOnEnter = False
+        Me.btnSpeichern.EvrovanImageKey = "Speichern"
         '
         'BelletraButton1
         '
@@ -255,9 +255,9 @@ Partial Class AdrDetailsBonitaetsgruppen
         Me.BelletraButton1.Belletra_BorderRadius = 0
         Me.BelletraButton1.Belletra_BorderSize = 1
         Me.BelletraButton1.Belletra_UseCustomFlatDesign = False
-        Me.BelletraButton1.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Mittel_24
-        Me.BelletraButton1.BelletraClickOnEnter = False
-        Me.BelletraButton1.BelletraImageKey = "Abbrechen"
+        Me.BelletraButton1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel_24
+        Me.BelletraButton1.EvrovanClickOnEnter = False
+        Me.BelletraButton1.EvrovanImageKey = "Abbrechen"
         '
         'AdrDetailsBonitaetsgruppen
         '
@@ -269,8 +269,8 @@ Partial Class AdrDetailsBonitaetsgruppen
         Me.Controls.Add(Me.btnEnabledStatus)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "AdrDetailsBonitaetsgruppen"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.GroupBox1.ResumeLayout(False)
         CType(Me.bNavHyperlinks, System.ComponentModel.ISupportInitialize).EndInit()
         Me.bNavHyperlinks.ResumeLayout(False)
@@ -281,18 +281,18 @@ Partial Class AdrDetailsBonitaetsgruppen
 
     End Sub
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents grdBonitaetsAmpel As Belletra.Basis.Controls.BelletraDataGridView
-    Friend WithEvents bNavHyperlinks As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents grdBonitaetsAmpel As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bNavHyperlinks As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents BindingNavigatorDeleteItem As Belletra.Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents BindingNavigatorDeleteItem As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents bsHyperlinks As System.Windows.Forms.BindingSource
     Friend WithEvents btnEnabledStatus As System.Windows.Forms.Button
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents btnSpeichern As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnSpeichern As Quatero.Controls.EvrovanButton
     Friend WithEvents Stufe As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Bezeichnung As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Ampelfarbe As System.Windows.Forms.DataGridViewComboBoxColumn
     Friend WithEvents Sperren As System.Windows.Forms.DataGridViewCheckBoxColumn
-    Friend WithEvents BelletraButton1 As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents BelletraButton1 As Quatero.Controls.EvrovanButton
 End Class

@@ -1,23 +1,23 @@
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.Datenbank
 Imports System.Data.SqlClient
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis
 Imports System.Drawing
 Imports System.ComponentModel
 Imports BelleTra.Adressen.Allgemein
 
 
 Public Class AdrDetailsBonitaetsgruppen
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
 #Region "Attribute"
 
     Private m_Adresse As Adresse
     Private m_MainForm As AdrMain
-    Private m_SqlRe As Belletra.Basis.Datenbank.SqlConnectResult
+    Private m_SqlRe As Quatero.Basis.Datenbank.SqlConnectResult
     Private m_OpenFileImage As Image
     Private m_OpenFolderImage As Image
-    Private DTBonitaet As Belletra.Basis.Datenbank.SqlConnectResult
+    Private DTBonitaet As Quatero.Basis.Datenbank.SqlConnectResult
     Private dtAmpelfarben As DataTable
 
 #End Region
@@ -28,9 +28,9 @@ Public Class AdrDetailsBonitaetsgruppen
         ' This call is required by the designer.
         InitializeComponent()
 
-        Me.BelletraFormAutoBackColorEnabled = False
-        Me.BelletraFormControlsEnabledSetzen = False
-        Me.BelletraFormMouseDownEnabled = True
+        Me.EvrovanFormAutoBackColorEnabled = False
+        Me.EvrovanFormControlsEnabledSetzen = False
+        Me.EvrovanFormMouseDownEnabled = True
         Me.BackColor = Color.Transparent
 
         dtAmpelfarben = New DataTable
@@ -79,9 +79,9 @@ Public Class AdrDetailsBonitaetsgruppen
             ' Only these German message texts are recognised. Any other wording ends in the
             ' generic notice.
             If ex.Message.Contains("Die Spalte lässt NULL-Werte nicht zu") Then
-                BelletraMsgBox.Show("Es wurden nicht alle Werte ausgefüllt. Speichern nicht möglich.", BelletraMsgBoxStyle.OKOnly + BelletraMsgBoxStyle.Exclamation)
+                EvrovanMsgBox.Show("Es wurden nicht alle Werte ausgefüllt. Speichern nicht möglich.", EvrovanMsgBoxStyle.ButtonOKOnly + EvrovanMsgBoxStyle.PictureExclamation)
             ElseIf ex.Message.Contains("doppelter Schlüssel") Then
-                BelletraMsgBox.Show("Es wurden doppelte Werte gefunden. Speichern nicht möglich. Bitte Korrigieren Sie Ihre Eingaben.", BelletraMsgBoxStyle.OKOnly + BelletraMsgBoxStyle.Exclamation)
+                EvrovanMsgBox.Show("Es wurden doppelte Werte gefunden. Speichern nicht möglich. Bitte Korrigieren Sie Ihre Eingaben.", EvrovanMsgBoxStyle.ButtonOKOnly + EvrovanMsgBoxStyle.PictureExclamation)
             Else
                 clsPushNotification.showPushInfo("Beim Speichern der Bonitätsgruppen ist ein Fehler aufgetreten. Bitte informieren Sie den DORDEREL Support.", 10)
             End If
@@ -92,7 +92,7 @@ Public Class AdrDetailsBonitaetsgruppen
 
     Private Sub BindingNavigatorDeleteItem_Click(sender As Object, e As EventArgs) Handles BindingNavigatorDeleteItem.Click
         Try
-            If BelletraMsgBox.Show("Soll die Bonitätsstufe mit der Bezeichnung '" & Me.grdBonitaetsAmpel.CurrentRow.Cells("Bezeichnung").Value & "' wirklich gelöscht werden?", BelletraMsgBoxStyle.YesNo, "Bonitätsstufe löschen", "Nicht löschen") = BelletraMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Soll die Bonitätsstufe mit der Bezeichnung '" & Me.grdBonitaetsAmpel.CurrentRow.Cells("Bezeichnung").Value & "' wirklich gelöscht werden?", EvrovanMsgBoxStyle.ButtonYesNo, "Bonitätsstufe löschen", "Nicht löschen") = EvrovanMsgBoxResult.EvrovanYes Then
                 ' This only removes the row locally. The database changes on Speichern.
                 Me.grdBonitaetsAmpel.Rows.Remove(Me.grdBonitaetsAmpel.CurrentRow)
             End If

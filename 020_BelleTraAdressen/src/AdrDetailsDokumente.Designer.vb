@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrDetailsDokumente
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -22,24 +22,24 @@ Partial Class AdrDetailsDokumente
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrDetailsDokumente))
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.btnPrev = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnNext = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnEbeneNachOben = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnPrev = New Quatero.Controls.EvrovanButton()
+        Me.btnNext = New Quatero.Controls.EvrovanButton()
+        Me.btnEbeneNachOben = New Quatero.Controls.EvrovanButton()
         Me.btnEnabledStatus = New System.Windows.Forms.Button()
-        Me.Navigatior = New Belletra.Controls.BelletraToolStrip()
+        Me.Navigatior = New Quatero.Controls.EvrovanToolStrip()
         Me.btnAnsicht = New System.Windows.Forms.ToolStripDropDownButton()
         Me.ListToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.DetailsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.LargeIconsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SmallIconsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.btnDateiHinzufügen = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.btnAktualisieren = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.btnDateiLoeschen = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.lvFiles = New Belletra.Controls.BelletraDirectoryListView()
-        Me.btnOrdner = New Belletra.Basis.Controls.BelletraButton()
-        Me.txtPfad = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.BelletraLabel1 = New Belletra.Basis.Controls.BelletraLabel()
+        Me.btnDateiHinzufügen = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.btnAktualisieren = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.btnDateiLoeschen = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.lvFiles = New Quatero.Controls.EvrovanDirectoryListView()
+        Me.btnOrdner = New Quatero.Controls.EvrovanButton()
+        Me.txtPfad = New Quatero.Controls.EvrovanTextBox()
+        Me.BelletraLabel1 = New Quatero.Controls.EvrovanLabel()
         Me.bsOutlook = New System.Windows.Forms.BindingSource(Me.components)
         Me.bsZeiten = New System.Windows.Forms.BindingSource(Me.components)
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
@@ -91,9 +91,9 @@ Partial Class AdrDetailsDokumente
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'btnNext
         '
@@ -116,9 +116,9 @@ Partial Class AdrDetailsDokumente
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'btnEbeneNachOben
         '
@@ -144,9 +144,9 @@ Partial Class AdrDetailsDokumente
         Me.btnEbeneNachOben.Belletra_BorderRadius = 3
         Me.btnEbeneNachOben.Belletra_BorderSize = 1
         Me.btnEbeneNachOben.Belletra_UseCustomFlatDesign = False
-        Me.btnEbeneNachOben.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Klein
-        Me.btnEbeneNachOben.BelletraClickOnEnter = False
-        Me.btnEbeneNachOben.BelletraImageKey = "OrdnerNachOben"
+        Me.btnEbeneNachOben.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnEbeneNachOben.EvrovanClickOnEnter = False
+        Me.btnEbeneNachOben.EvrovanImageKey = "OrdnerNachOben"
         '
         'btnEnabledStatus
         '
@@ -227,7 +227,7 @@ Partial Class AdrDetailsDokumente
         Me.btnDateiHinzufügen.Size = New System.Drawing.Size(117, 22)
         Me.btnDateiHinzufügen.Text = "Datei hinzufügen"
         Me.btnDateiHinzufügen.ToolTipText = "Datei hinzufügen"
-        Me.btnDateiHinzufügen.BelletraImageKey = "Plus"
+        Me.btnDateiHinzufügen.EvrovanImageKey = "Plus"
         '
         'btnAktualisieren
         '
@@ -237,7 +237,7 @@ Partial Class AdrDetailsDokumente
         Me.btnAktualisieren.Name = "btnAktualisieren"
         Me.btnAktualisieren.Size = New System.Drawing.Size(95, 22)
         Me.btnAktualisieren.Text = "Aktualisieren"
-        Me.btnAktualisieren.BelletraImageKey = "Refresh"
+        Me.btnAktualisieren.EvrovanImageKey = "Refresh"
         '
         'btnDateiLoeschen
         '
@@ -246,7 +246,7 @@ Partial Class AdrDetailsDokumente
         Me.btnDateiLoeschen.Name = "btnDateiLoeschen"
         Me.btnDateiLoeschen.Size = New System.Drawing.Size(98, 22)
         Me.btnDateiLoeschen.Text = "Datei löschen"
-        Me.btnDateiLoeschen.BelletraImageKey = "Minus"
+        Me.btnDateiLoeschen.EvrovanImageKey = "Minus"
         '
         'lvFiles
         '
@@ -263,12 +263,12 @@ Partial Class AdrDetailsDokumente
         Me.lvFiles.Size = New System.Drawing.Size(595, 315)
         Me.lvFiles.TabIndex = 3
         Me.lvFiles.UseCompatibleStateImageBehavior = False
-        Me.lvFiles.BelletraAllowUsersToSortColumns = True
-        Me.lvFiles.BelletraCallbackAnsichtAktualisieren = Nothing
-        Me.lvFiles.BelletraDirectory = Nothing
-        Me.lvFiles.BelletraRegistryKey = ""
-        Me.lvFiles.BelletraRightClickMenueVisible = False
-        Me.lvFiles.BelletraSaveColumnSort = True
+        Me.lvFiles.EvrovanAllowUsersToSortColumns = True
+        Me.lvFiles.EvrovanCallbackAnsichtAktualisieren = Nothing
+        Me.lvFiles.EvrovanDirectory = Nothing
+        Me.lvFiles.EvrovanRegistryKey = ""
+        Me.lvFiles.EvrovanRightClickMenueVisible = False
+        Me.lvFiles.EvrovanSaveColumnSort = True
         '
         'btnOrdner
         '
@@ -293,9 +293,9 @@ Partial Class AdrDetailsDokumente
         Me.btnOrdner.Belletra_BorderRadius = 0
         Me.btnOrdner.Belletra_BorderSize = 1
         Me.btnOrdner.Belletra_UseCustomFlatDesign = False
-        Me.btnOrdner.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnOrdner.BelletraClickOnEnter = False
-        Me.btnOrdner.BelletraImageKey = "Ordner"
+        Me.btnOrdner.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnOrdner.EvrovanClickOnEnter = False
+        Me.btnOrdner.EvrovanImageKey = "Ordner"
         '
         'txtPfad
         '
@@ -306,16 +306,16 @@ Partial Class AdrDetailsDokumente
         Me.txtPfad.ReadOnly = True
         Me.txtPfad.Size = New System.Drawing.Size(416, 20)
         Me.txtPfad.TabIndex = 1
-        Me.txtPfad.BelletraDataBoundProzentBox = False
-        Me.txtPfad.BelletraFormatEnabled = False
-        Me.txtPfad.BelletraFormatString = "#,##0.00"
-        Me.txtPfad.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimal
-        Me.txtPfad.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtPfad.BelletraOnFocusTextSelected = False
-        Me.txtPfad.BelletraProzentAusgabeAktivieren = False
-        Me.txtPfad.BelletraProzentText = "0,00000"
-        Me.txtPfad.BelletraSetDefaultValue = True
-        Me.txtPfad.BelletraWinContextMenuEnabled = True
+        Me.txtPfad.EvrovanDataBoundProzentBox = False
+        Me.txtPfad.EvrovanFormatEnabled = False
+        Me.txtPfad.EvrovanFormatString = "#,##0.00"
+        Me.txtPfad.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtPfad.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtPfad.EvrovanOnFocusTextSelected = False
+        Me.txtPfad.EvrovanProzentAusgabeAktivieren = False
+        Me.txtPfad.EvrovanProzentText = "0,00000"
+        Me.txtPfad.EvrovanSetDefaultValue = True
+        Me.txtPfad.EvrovanWinContextMenuEnabled = True
         '
         'BelletraLabel1
         '
@@ -326,7 +326,7 @@ Partial Class AdrDetailsDokumente
         Me.BelletraLabel1.Size = New System.Drawing.Size(29, 13)
         Me.BelletraLabel1.TabIndex = 0
         Me.BelletraLabel1.Text = "Pfad"
-        Me.BelletraLabel1.BelletraWährungAnzeigen = False
+        Me.BelletraLabel1.EvrovanWährungAnzeigen = False
         '
         'bsOutlook
         '
@@ -341,9 +341,9 @@ Partial Class AdrDetailsDokumente
         Me.Controls.Add(Me.GroupBox1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "AdrDetailsDokumente"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = -56
-        Me.BelletraFormTabWithEnterEnabled = True
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = -56
+        Me.EvrovanFormTabWithEnterEnabled = True
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.Navigatior.ResumeLayout(False)
@@ -357,23 +357,23 @@ Partial Class AdrDetailsDokumente
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents bsOutlook As System.Windows.Forms.BindingSource
     Friend WithEvents bsZeiten As System.Windows.Forms.BindingSource
-    Friend WithEvents btnOrdner As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnOrdner As Quatero.Controls.EvrovanButton
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents txtPfad As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents BelletraLabel1 As Belletra.Basis.Controls.BelletraLabel
-    Friend WithEvents lvFiles As BelleTra.Controls.BelletraDirectoryListView
-    Friend WithEvents Navigatior As BelleTra.Controls.BelletraToolStrip
+    Friend WithEvents txtPfad As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents BelletraLabel1 As Quatero.Controls.EvrovanLabel
+    Friend WithEvents lvFiles As Quatero.Controls.EvrovanDirectoryListView
+    Friend WithEvents Navigatior As Quatero.Controls.EvrovanToolStrip
     Friend WithEvents btnAnsicht As System.Windows.Forms.ToolStripDropDownButton
     Friend WithEvents ListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DetailsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LargeIconsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SmallIconsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents btnDateiHinzufügen As Belletra.Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents btnDateiHinzufügen As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents btnEnabledStatus As System.Windows.Forms.Button
-    Friend WithEvents btnAktualisieren As Belletra.Basis.Controls.BelletraSmallToolStripButton
-    Friend WithEvents btnEbeneNachOben As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnPrev As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnNext As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnDateiLoeschen As Belletra.Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents btnAktualisieren As Quatero.Controls.EvrovanSmallToolStripButton
+    Friend WithEvents btnEbeneNachOben As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnDateiLoeschen As Quatero.Controls.EvrovanSmallToolStripButton
 End Class

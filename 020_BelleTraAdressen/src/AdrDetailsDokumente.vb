@@ -1,15 +1,15 @@
 Imports BelleTra.Adressen.Allgemein
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Forms
 Imports System.IO
 Imports System.Data.SqlClient
 Imports BelleTra.Adressen.AdrBaum
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Registry
-Imports Belletra.Basis
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Registry
+Imports Quatero.Basis
 
 Public Class AdrDetailsDokumente
-    Inherits BelletraForm
+    Inherits EvrovanForm
     Implements IAdrDetailForm
 
     Private m_Adresse As Adresse
@@ -18,18 +18,18 @@ Public Class AdrDetailsDokumente
     Public Sub New(ByVal nAdresse As Adresse, ByVal nMainForm As AdrMain)
         InitializeComponent()
 
-        BelletraFormAutoBackColorEnabled = False
+        EvrovanFormAutoBackColorEnabled = False
 
-        BelletraFormControlsEnabledSetzen = True
+        EvrovanFormControlsEnabledSetzen = True
         ' These controls are left out of the base form's automatic enabling and disabling, so the
         ' path, Explorer and navigation buttons stay usable.
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txtPfad)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnOrdner)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txtPfad)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnOrdner)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
 
-        BelletraFormMouseDownEnabled = True
-        BelletraFormMouseDownOption.MouseDownEvent = AddressOf Form_MouseDown
+        EvrovanFormMouseDownEnabled = True
+        EvrovanFormMouseDownOption.MouseDownEvent = AddressOf Form_MouseDown
 
         Me.BackColor = Color.Transparent
 
@@ -37,7 +37,7 @@ Public Class AdrDetailsDokumente
         m_MainForm = nMainForm
         ' The list view's own context menu stays hidden. lvFiles_MouseDown builds the menu for
         ' this form instead.
-        lvFiles.BelletraRightClickMenueVisible = False
+        lvFiles.EvrovanRightClickMenueVisible = False
     End Sub
 
     Private Sub AdrDetailsDokumente_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -56,12 +56,12 @@ Public Class AdrDetailsDokumente
         ' Column settings are kept under a separate registry key for Büro records. All other
         ' groups, and a missing record, share "PersonalDokumente".
         If m_Adresse IsNot Nothing AndAlso m_Adresse.Gruppe = AdrGruppe.Büro Then
-            lvFiles.BelletraRegistryKey = "AdrDokumente"
+            lvFiles.EvrovanRegistryKey = "AdrDokumente"
         Else
-            lvFiles.BelletraRegistryKey = "PersonalDokumente"
+            lvFiles.EvrovanRegistryKey = "PersonalDokumente"
         End If
         ' This lets the list view trigger a full reload through ShowAdresse().
-        lvFiles.BelletraCallbackAnsichtAktualisieren = New BelleTra.Controls.BelletraDirectoryListView.DelAnsichtAktualisieren(AddressOf ShowAdresse)
+        lvFiles.EvrovanCallbackAnsichtAktualisieren = New Quatero.Controls.EvrovanDirectoryListView.DelAnsichtAktualisieren(AddressOf ShowAdresse)
 
         ' The view is stored as the integer of the View enum (see FormClosed). When no value is
         ' stored, 3, which is View.List, is used.

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrDetailsEditAnreden
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -21,37 +21,37 @@ Partial Class AdrDetailsEditAnreden
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrDetailsEditAnreden))
-        Dim BelletraDataGridViewDefaultColumn1 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn2 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn3 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn4 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn5 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn6 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn7 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn8 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn9 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn10 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn11 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn12 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn1 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn2 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn3 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn4 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn5 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn6 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn7 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn8 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn9 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn10 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn11 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn12 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.bNavHyperlinks = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavHyperlinks = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItemAnreden = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.BindingNavigatorDeleteItemAnrede = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.grdAnreden = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.BindingNavigatorDeleteItemAnrede = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.grdAnreden = New Quatero.Controls.EvrovanDataGridView()
         Me.AnredeID = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Anrede = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.btnEnabledStatus = New System.Windows.Forms.Button()
         Me.bsHyperlinks = New System.Windows.Forms.BindingSource(Me.components)
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
-        Me.btnSpeichern = New Belletra.Basis.Controls.BelletraButton()
-        Me.BelletraButton1 = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnSpeichern = New Quatero.Controls.EvrovanButton()
+        Me.BelletraButton1 = New Quatero.Controls.EvrovanButton()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.BelletraBindingNavigator1 = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.BelletraBindingNavigator1 = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItemBriefAnreden = New System.Windows.Forms.ToolStripLabel()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
-        Me.BindingNavigatorDeleteItemBriefanrede = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.grdBriefAnreden = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.BindingNavigatorDeleteItemBriefanrede = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.grdBriefAnreden = New Quatero.Controls.EvrovanDataGridView()
         Me.GroupBox1.SuspendLayout()
         CType(Me.bNavHyperlinks, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.bNavHyperlinks.SuspendLayout()
@@ -120,7 +120,7 @@ Partial Class AdrDetailsEditAnreden
         Me.BindingNavigatorDeleteItemAnrede.Name = "BindingNavigatorDeleteItemAnrede"
         Me.BindingNavigatorDeleteItemAnrede.Size = New System.Drawing.Size(23, 22)
         Me.BindingNavigatorDeleteItemAnrede.Text = "Löschen"
-        Me.BindingNavigatorDeleteItemAnrede.BelletraImageKey = "Minus"
+        Me.BindingNavigatorDeleteItemAnrede.EvrovanImageKey = "Minus"
         '
         'grdAnreden
         '
@@ -141,7 +141,7 @@ Partial Class AdrDetailsEditAnreden
         Me.grdAnreden.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdAnreden.Size = New System.Drawing.Size(305, 181)
         Me.grdAnreden.TabIndex = 0
-        Me.grdAnreden.BelletraDGVColsNotInvisible = Nothing
+        Me.grdAnreden.EvrovanDGVColsNotInvisible = Nothing
         BelletraDataGridViewDefaultColumn1.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn1.Name = "colLinkID"
         BelletraDataGridViewDefaultColumn1.Visible = False
@@ -160,17 +160,17 @@ Partial Class AdrDetailsEditAnreden
         BelletraDataGridViewDefaultColumn6.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn6.Name = "colButtonAuswahlFolder"
         BelletraDataGridViewDefaultColumn6.Width = 28
-        Me.grdAnreden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
-        Me.grdAnreden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
-        Me.grdAnreden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
-        Me.grdAnreden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
-        Me.grdAnreden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
-        Me.grdAnreden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
-        Me.grdAnreden.BelletraDGVEditColumns = Nothing
-        Me.grdAnreden.BelletraDGVRegistryKey = "AdrDetailsHyperlinks_grdHyperlinks"
-        Me.grdAnreden.BelletraDGVSaveOption = CType(0, Belletra.Basis.Controls.BelletraDataGridViewSaveOption)
-        Me.grdAnreden.BelletraDGVShowColumnsMenue = False
-        Me.grdAnreden.BelletraEnableSystemContextMenu = False
+        Me.grdAnreden.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
+        Me.grdAnreden.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
+        Me.grdAnreden.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
+        Me.grdAnreden.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
+        Me.grdAnreden.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
+        Me.grdAnreden.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
+        Me.grdAnreden.EvrovanDGVEditColumns = Nothing
+        Me.grdAnreden.EvrovanDGVRegistryKey = "AdrDetailsHyperlinks_grdHyperlinks"
+        Me.grdAnreden.EvrovanDGVSaveOption = CType(0, Quatero.Controls.EvrovanDataGridViewSaveOption)
+        Me.grdAnreden.EvrovanDGVShowColumnsMenue = False
+        Me.grdAnreden.EvrovanEnableSystemContextMenu = False
         '
         'AnredeID
         '
@@ -225,9 +225,9 @@ Partial Class AdrDetailsEditAnreden
         Me.btnSpeichern.Belletra_BorderRadius = 0
         Me.btnSpeichern.Belletra_BorderSize = 1
         Me.btnSpeichern.Belletra_UseCustomFlatDesign = False
-        Me.btnSpeichern.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard_115x26
-        Me.btnSpeichern.BelletraClickOnEnter = False
-        Me.btnSpeichern.BelletraImageKey = "Speichern"
+        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnSpeichern.EvrovanClickOnEnter = False
+        Me.btnSpeichern.EvrovanImageKey = "Speichern"
         '
         'BelletraButton1
         '
@@ -252,9 +252,9 @@ Partial Class AdrDetailsEditAnreden
         Me.BelletraButton1.Belletra_BorderRadius = 0
         Me.BelletraButton1.Belletra_BorderSize = 1
         Me.BelletraButton1.Belletra_UseCustomFlatDesign = False
-        Me.BelletraButton1.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard_115x26
-        Me.BelletraButton1.BelletraClickOnEnter = False
-        Me.BelletraButton1.BelletraImageKey = "Abbrechen"
+        Me.BelletraButton1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.BelletraButton1.EvrovanClickOnEnter = False
+        Me.BelletraButton1.EvrovanImageKey = "Abbrechen"
         '
         'GroupBox2
         '
@@ -313,7 +313,7 @@ Partial Class AdrDetailsEditAnreden
         Me.BindingNavigatorDeleteItemBriefanrede.Name = "BindingNavigatorDeleteItemBriefanrede"
         Me.BindingNavigatorDeleteItemBriefanrede.Size = New System.Drawing.Size(23, 22)
         Me.BindingNavigatorDeleteItemBriefanrede.Text = "Löschen"
-        Me.BindingNavigatorDeleteItemBriefanrede.BelletraImageKey = "Minus"
+        Me.BindingNavigatorDeleteItemBriefanrede.EvrovanImageKey = "Minus"
         '
         'grdBriefAnreden
         '
@@ -333,7 +333,7 @@ Partial Class AdrDetailsEditAnreden
         Me.grdBriefAnreden.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdBriefAnreden.Size = New System.Drawing.Size(305, 170)
         Me.grdBriefAnreden.TabIndex = 0
-        Me.grdBriefAnreden.BelletraDGVColsNotInvisible = Nothing
+        Me.grdBriefAnreden.EvrovanDGVColsNotInvisible = Nothing
         BelletraDataGridViewDefaultColumn7.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn7.Name = "colLinkID"
         BelletraDataGridViewDefaultColumn7.Visible = False
@@ -352,17 +352,17 @@ Partial Class AdrDetailsEditAnreden
         BelletraDataGridViewDefaultColumn12.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn12.Name = "colButtonAuswahlFolder"
         BelletraDataGridViewDefaultColumn12.Width = 28
-        Me.grdBriefAnreden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn7)
-        Me.grdBriefAnreden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn8)
-        Me.grdBriefAnreden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn9)
-        Me.grdBriefAnreden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn10)
-        Me.grdBriefAnreden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn11)
-        Me.grdBriefAnreden.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn12)
-        Me.grdBriefAnreden.BelletraDGVEditColumns = Nothing
-        Me.grdBriefAnreden.BelletraDGVRegistryKey = "AdrDetailsHyperlinks_grdHyperlinks"
-        Me.grdBriefAnreden.BelletraDGVSaveOption = CType(0, Belletra.Basis.Controls.BelletraDataGridViewSaveOption)
-        Me.grdBriefAnreden.BelletraDGVShowColumnsMenue = False
-        Me.grdBriefAnreden.BelletraEnableSystemContextMenu = False
+        Me.grdBriefAnreden.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn7)
+        Me.grdBriefAnreden.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn8)
+        Me.grdBriefAnreden.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn9)
+        Me.grdBriefAnreden.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn10)
+        Me.grdBriefAnreden.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn11)
+        Me.grdBriefAnreden.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn12)
+        Me.grdBriefAnreden.EvrovanDGVEditColumns = Nothing
+        Me.grdBriefAnreden.EvrovanDGVRegistryKey = "AdrDetailsHyperlinks_grdHyperlinks"
+        Me.grdBriefAnreden.EvrovanDGVSaveOption = CType(0, Quatero.Controls.EvrovanDataGridViewSaveOption)
+        Me.grdBriefAnreden.EvrovanDGVShowColumnsMenue = False
+        Me.grdBriefAnreden.EvrovanEnableSystemContextMenu = False
         '
         'AdrDetailsEditAnreden
         '
@@ -376,8 +376,8 @@ Partial Class AdrDetailsEditAnreden
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "AdrDetailsEditAnreden"
         Me.Text = "Anreden bearbeiten"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.GroupBox1.ResumeLayout(False)
         CType(Me.bNavHyperlinks, System.ComponentModel.ISupportInitialize).EndInit()
         Me.bNavHyperlinks.ResumeLayout(False)
@@ -393,22 +393,22 @@ Partial Class AdrDetailsEditAnreden
 
     End Sub
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents grdAnreden As Belletra.Basis.Controls.BelletraDataGridView
-    Friend WithEvents bNavHyperlinks As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents grdAnreden As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bNavHyperlinks As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItemAnreden As System.Windows.Forms.ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents BindingNavigatorDeleteItemAnrede As Belletra.Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents BindingNavigatorDeleteItemAnrede As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents bsHyperlinks As System.Windows.Forms.BindingSource
     Friend WithEvents btnEnabledStatus As System.Windows.Forms.Button
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents btnSpeichern As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents BelletraButton1 As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnSpeichern As Quatero.Controls.EvrovanButton
+    Friend WithEvents BelletraButton1 As Quatero.Controls.EvrovanButton
     Friend WithEvents AnredeID As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Anrede As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents BelletraBindingNavigator1 As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents BelletraBindingNavigator1 As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItemBriefAnreden As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents BindingNavigatorDeleteItemBriefanrede As Belletra.Basis.Controls.BelletraSmallToolStripButton
-    Friend WithEvents grdBriefAnreden As Belletra.Basis.Controls.BelletraDataGridView
+    Friend WithEvents BindingNavigatorDeleteItemBriefanrede As Quatero.Controls.EvrovanSmallToolStripButton
+    Friend WithEvents grdBriefAnreden As Quatero.Controls.EvrovanDataGridView
 End Class

@@ -1,7 +1,7 @@
-Imports BelleTra.Basis.Datenbank
-Imports BelleTra.Basis.Forms
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Forms
 
-Public Class AdrDetailsEditAnreden : Inherits Belletra.Basis.Forms.BelletraForm
+Public Class AdrDetailsEditAnreden : Inherits Quatero.Basis.Forms.EvrovanForm
     Private m_Adresse As Adresse
     Private m_MainForm As AdrMain
     Private m_SqlRe As SqlConnectResult
@@ -11,9 +11,9 @@ Public Class AdrDetailsEditAnreden : Inherits Belletra.Basis.Forms.BelletraForm
     Public Sub New()
         MyBase.New()
         Me.InitializeComponent()
-        Me.BelletraFormAutoBackColorEnabled = False
-        Me.BelletraFormControlsEnabledSetzen = False
-        Me.BelletraFormMouseDownEnabled = True
+        Me.EvrovanFormAutoBackColorEnabled = False
+        Me.EvrovanFormControlsEnabledSetzen = False
+        Me.EvrovanFormMouseDownEnabled = True
         Me.BackColor = Color.Transparent
     End Sub
     Dim DTAnrede As SqlConnectResult
@@ -53,7 +53,7 @@ Public Class AdrDetailsEditAnreden : Inherits Belletra.Basis.Forms.BelletraForm
 
         ' If no row is current, the exception is caught and the click does nothing.
         Try
-            If BelletraMsgBox.Show("Soll die Anrede mit der Bezeichnung '" & grdAnreden.CurrentRow.Cells("Anrede").Value & "' wirklich gelöscht werden?", BelletraMsgBoxStyle.YesNo, "Anrede löschen", "Nicht löschen") = BelletraMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Soll die Anrede mit der Bezeichnung '" & grdAnreden.CurrentRow.Cells("Anrede").Value & "' wirklich gelöscht werden?", EvrovanMsgBoxStyle.ButtonYesNo, "Anrede löschen", "Nicht löschen") = EvrovanMsgBoxResult.EvrovanYes Then
                 ' This only changes the bound DataTable. The database row is deleted when
                 ' Speichern runs the adapter's Update.
                 grdAnreden.Rows.Remove(grdAnreden.CurrentRow)
@@ -84,7 +84,7 @@ Public Class AdrDetailsEditAnreden : Inherits Belletra.Basis.Forms.BelletraForm
     End Sub
     Private Sub BindingNavigatorDeleteItemBriefanrede_Click(sender As Object, e As EventArgs) Handles BindingNavigatorDeleteItemBriefanrede.Click
         Try
-            If BelletraMsgBox.Show("Soll die Briefanrede mit der Bezeichnung '" & grdBriefAnreden.CurrentRow.Cells("Anrede").Value & "' wirklich gelöscht werden?", BelletraMsgBoxStyle.YesNo, "Anrede löschen", "Nicht löschen") = BelletraMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Soll die Briefanrede mit der Bezeichnung '" & grdBriefAnreden.CurrentRow.Cells("Anrede").Value & "' wirklich gelöscht werden?", EvrovanMsgBoxStyle.ButtonYesNo, "Anrede löschen", "Nicht löschen") = EvrovanMsgBoxResult.EvrovanYes Then
                 grdBriefAnreden.Rows.Remove(grdBriefAnreden.CurrentRow)
             End If
         Catch ex As Exception

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrDetailsEmailAdressen
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -21,22 +21,22 @@ Partial Class AdrDetailsEmailAdressen
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrDetailsEmailAdressen))
-        Dim BelletraDataGridViewDefaultColumn1 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn2 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn3 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn4 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn5 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn6 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn1 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn2 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn3 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn4 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn5 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn6 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.btnPrev = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnNext = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnPrev = New Quatero.Controls.EvrovanButton()
+        Me.btnNext = New Quatero.Controls.EvrovanButton()
         Me.btnEnabledStatus = New System.Windows.Forms.Button()
-        Me.bNavEmailAdressen = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
-        Me.BindingNavigatorAddNewItem = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
+        Me.bNavEmailAdressen = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
+        Me.BindingNavigatorAddNewItem = New Quatero.Controls.EvrovanSmallToolStripButton()
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.BindingNavigatorDeleteItem = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.grdEmailAdressen = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.BindingNavigatorDeleteItem = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.grdEmailAdressen = New Quatero.Controls.EvrovanDataGridView()
         Me.bsEmailAdressen = New System.Windows.Forms.BindingSource(Me.components)
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.colID = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -88,9 +88,9 @@ Partial Class AdrDetailsEmailAdressen
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'btnNext
         '
@@ -113,9 +113,9 @@ Partial Class AdrDetailsEmailAdressen
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'btnEnabledStatus
         '
@@ -162,7 +162,7 @@ Partial Class AdrDetailsEmailAdressen
         Me.BindingNavigatorAddNewItem.Name = "BindingNavigatorAddNewItem"
         Me.BindingNavigatorAddNewItem.Size = New System.Drawing.Size(23, 22)
         Me.BindingNavigatorAddNewItem.Text = "Neu hinzufügen"
-        Me.BindingNavigatorAddNewItem.BelletraImageKey = "Plus"
+        Me.BindingNavigatorAddNewItem.EvrovanImageKey = "Plus"
         '
         'BindingNavigatorCountItem
         '
@@ -184,7 +184,7 @@ Partial Class AdrDetailsEmailAdressen
         Me.BindingNavigatorDeleteItem.Name = "BindingNavigatorDeleteItem"
         Me.BindingNavigatorDeleteItem.Size = New System.Drawing.Size(23, 22)
         Me.BindingNavigatorDeleteItem.Text = "Löschen"
-        Me.BindingNavigatorDeleteItem.BelletraImageKey = "Minus"
+        Me.BindingNavigatorDeleteItem.EvrovanImageKey = "Minus"
         '
         'grdEmailAdressen
         '
@@ -200,7 +200,7 @@ Partial Class AdrDetailsEmailAdressen
         Me.grdEmailAdressen.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
         Me.grdEmailAdressen.Size = New System.Drawing.Size(621, 322)
         Me.grdEmailAdressen.TabIndex = 0
-        Me.grdEmailAdressen.BelletraDGVColsNotInvisible = Nothing
+        Me.grdEmailAdressen.EvrovanDGVColsNotInvisible = Nothing
         BelletraDataGridViewDefaultColumn1.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn1.Name = "colLinkID"
         BelletraDataGridViewDefaultColumn1.Visible = False
@@ -219,17 +219,17 @@ Partial Class AdrDetailsEmailAdressen
         BelletraDataGridViewDefaultColumn6.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn6.Name = "colButtonAuswahlFolder"
         BelletraDataGridViewDefaultColumn6.Width = 28
-        Me.grdEmailAdressen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
-        Me.grdEmailAdressen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
-        Me.grdEmailAdressen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
-        Me.grdEmailAdressen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
-        Me.grdEmailAdressen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
-        Me.grdEmailAdressen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
-        Me.grdEmailAdressen.BelletraDGVEditColumns = Nothing
-        Me.grdEmailAdressen.BelletraDGVRegistryKey = "AdrDetailsHyperlinks_grdHyperlinks"
-        Me.grdEmailAdressen.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.NotSorted
-        Me.grdEmailAdressen.BelletraDGVShowColumnsMenue = False
-        Me.grdEmailAdressen.BelletraEnableSystemContextMenu = False
+        Me.grdEmailAdressen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
+        Me.grdEmailAdressen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
+        Me.grdEmailAdressen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
+        Me.grdEmailAdressen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
+        Me.grdEmailAdressen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
+        Me.grdEmailAdressen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
+        Me.grdEmailAdressen.EvrovanDGVEditColumns = Nothing
+        Me.grdEmailAdressen.EvrovanDGVRegistryKey = "AdrDetailsHyperlinks_grdHyperlinks"
+        Me.grdEmailAdressen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NotSorted
+        Me.grdEmailAdressen.EvrovanDGVShowColumnsMenue = False
+        Me.grdEmailAdressen.EvrovanEnableSystemContextMenu = False
         '
         'colID
         '
@@ -277,8 +277,8 @@ Partial Class AdrDetailsEmailAdressen
         Me.Controls.Add(Me.GroupBox1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "AdrDetailsEmailAdressen"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.GroupBox1.ResumeLayout(False)
         CType(Me.bNavEmailAdressen, System.ComponentModel.ISupportInitialize).EndInit()
         Me.bNavEmailAdressen.ResumeLayout(False)
@@ -290,17 +290,17 @@ Partial Class AdrDetailsEmailAdressen
     End Sub
 
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents grdEmailAdressen As Belletra.Basis.Controls.BelletraDataGridView
-    Friend WithEvents bNavEmailAdressen As Belletra.Basis.Controls.BelletraBindingNavigator
-    Friend WithEvents BindingNavigatorAddNewItem As Belletra.Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents grdEmailAdressen As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bNavEmailAdressen As Quatero.Controls.EvrovanBindingNavigator
+    Friend WithEvents BindingNavigatorAddNewItem As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents BindingNavigatorDeleteItem As Belletra.Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents BindingNavigatorDeleteItem As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents bsEmailAdressen As System.Windows.Forms.BindingSource
     Friend WithEvents btnEnabledStatus As Button
     Friend WithEvents ToolTip1 As ToolTip
-    Friend WithEvents btnPrev As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnNext As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
     Friend WithEvents colID As DataGridViewTextBoxColumn
     Friend WithEvents colEmailTyp As DataGridViewComboBoxColumn
     Friend WithEvents colEmail As DataGridViewTextBoxColumn

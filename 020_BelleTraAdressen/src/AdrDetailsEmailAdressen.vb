@@ -1,12 +1,12 @@
 Imports BelleTra.Adressen.Allgemein.AdrConnect
-Imports Belletra.Basis
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Datentypen.UtilString
+Imports Quatero.Basis
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Datentypen.UtilString
 Imports Belletra.Basis.UtilMail
 
 Public Class AdrDetailsEmailAdressen
-    Inherits BelletraForm
+    Inherits EvrovanForm
     Implements IAdrDetailForm
 
     Private m_Adresse As Adresse
@@ -19,15 +19,15 @@ Public Class AdrDetailsEmailAdressen
 
     Public Sub New(nAdresse As Adresse, nMainForm As AdrMain)
         InitializeComponent()
-        BelletraFormAutoBackColorEnabled = False
-        BelletraFormControlsEnabledSetzen = True
+        EvrovanFormAutoBackColorEnabled = False
+        EvrovanFormControlsEnabledSetzen = True
         ' These stay usable when the base form disables controls, so mails can be sent and pages
         ' changed in read mode. Editing is blocked through the column ReadOnly flags instead.
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(grdEmailAdressen)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
-        BelletraFormMouseDownEnabled = True
-        BelletraFormMouseDownOption.MouseDownEvent = AddressOf Me.Form_MouseDown
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(grdEmailAdressen)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
+        EvrovanFormMouseDownEnabled = True
+        EvrovanFormMouseDownOption.MouseDownEvent = AddressOf Me.Form_MouseDown
 
         Me.BackColor = Color.Transparent
 
@@ -150,7 +150,7 @@ Public Class AdrDetailsEmailAdressen
     Private Sub grdHyperlinks_CellMouseDown(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles grdEmailAdressen.CellMouseDown
         If e.RowIndex >= 0 AndAlso e.Button = Windows.Forms.MouseButtons.Right Then
             grdEmailAdressen.SelectRow(e.RowIndex)
-            Dim frm As New Belletra.Basis.Forms.PopUp(Me)
+            Dim frm As New Quatero.Basis.Forms.PopUp(Me)
             ' The popup items follow the same edit flag as the navigator.
             frm.AddItem("Anlegen", "Plus", AddressOf popUp_Anlegen_Click, btnEnabledStatus.Enabled)
             frm.AddItem("Löschen", "Minus", AddressOf popUp_Löschen_Click, btnEnabledStatus.Enabled)
@@ -196,11 +196,11 @@ Public Class AdrDetailsEmailAdressen
         End If
 
         ' DefaultButton2 makes Enter keep the record.
-        If BelletraMsgBox.Show("Aktuellen Datensatz wirklich löschen?",
-        BelletraMsgBoxStyle.YesNo + BelletraMsgBoxStyle.DefaultButton2 + BelletraMsgBoxStyle.Information,
+        If EvrovanMsgBox.Show("Aktuellen Datensatz wirklich löschen?",
+        EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.DefaultButtonNo + EvrovanMsgBoxStyle.PictureInformation,
         "Löschen",
         "Nicht löschen",
-        "AdrEmailAdressen", "Löschen", "Frage") = BelletraMsgBoxResult.Yes Then
+        "AdrEmailAdressen", "Löschen", "Frage") = EvrovanMsgBoxResult.EvrovanYes Then
             bsEmailAdressen.RemoveCurrent()
             ' The designer sets DeleteItem to Nothing, so the navigator never deletes on its own.
             ' This method keeps the button state in step instead.

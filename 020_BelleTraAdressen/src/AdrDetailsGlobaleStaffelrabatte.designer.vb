@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrDetailsGlobaleStaffelrabatte
-    Inherits Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -28,13 +28,13 @@ Partial Class AdrDetailsGlobaleStaffelrabatte
         Dim DataGridViewCellStyle5 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
         Dim DataGridViewCellStyle6 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
         Me.gbStaffelrabatte = New System.Windows.Forms.GroupBox
-        Me.bNavRabattstaffel = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavRabattstaffel = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator
-        Me.BindingNavigatorDeleteItem = New Belletra.Basis.Controls.BelletraSmallToolStripButton
-        Me.cmd_AddEntry = New Belletra.Basis.Controls.BelletraSmallToolStripButton
-        Me.cmdSave = New Belletra.Basis.Controls.BelletraSmallToolStripButton
-        Me.grdRabattStaffel = New Belletra.Basis.Controls.BelletraDataGridView
+        Me.BindingNavigatorDeleteItem = New Quatero.Controls.EvrovanSmallToolStripButton
+        Me.cmd_AddEntry = New Quatero.Controls.EvrovanSmallToolStripButton
+        Me.cmdSave = New Quatero.Controls.EvrovanSmallToolStripButton
+        Me.grdRabattStaffel = New Quatero.Controls.EvrovanDataGridView
         Me.Artikelident = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.AbMenge = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.Rabatt = New System.Windows.Forms.DataGridViewTextBoxColumn
@@ -104,7 +104,7 @@ Partial Class AdrDetailsGlobaleStaffelrabatte
         Me.BindingNavigatorDeleteItem.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.BindingNavigatorDeleteItem.Name = "BindingNavigatorDeleteItem"
         Me.BindingNavigatorDeleteItem.Size = New System.Drawing.Size(23, 22)
-        Me.BindingNavigatorDeleteItem.BelletraImageKey = "Minus"
+        Me.BindingNavigatorDeleteItem.EvrovanImageKey = "Minus"
         Me.BindingNavigatorDeleteItem.Text = "BelletraSmallToolStripButton1"
         '
         'cmd_AddEntry
@@ -114,7 +114,7 @@ Partial Class AdrDetailsGlobaleStaffelrabatte
         Me.cmd_AddEntry.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.cmd_AddEntry.Name = "cmd_AddEntry"
         Me.cmd_AddEntry.Size = New System.Drawing.Size(23, 22)
-        Me.cmd_AddEntry.BelletraImageKey = "Plus"
+        Me.cmd_AddEntry.EvrovanImageKey = "Plus"
         Me.cmd_AddEntry.Text = "BelletraSmallToolStripButton1"
         '
         'cmdSave
@@ -124,7 +124,7 @@ Partial Class AdrDetailsGlobaleStaffelrabatte
         Me.cmdSave.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.cmdSave.Name = "cmdSave"
         Me.cmdSave.Size = New System.Drawing.Size(23, 22)
-        Me.cmdSave.BelletraImageKey = "Speichern"
+        Me.cmdSave.EvrovanImageKey = "Speichern"
         Me.cmdSave.Text = "BelletraSmallToolStripButton1"
         '
         'grdRabattStaffel
@@ -145,12 +145,12 @@ Partial Class AdrDetailsGlobaleStaffelrabatte
         Me.grdRabattStaffel.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
         Me.grdRabattStaffel.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdRabattStaffel.Size = New System.Drawing.Size(863, 330)
-        Me.grdRabattStaffel.BelletraDGVColsNotInvisible = Nothing
-        Me.grdRabattStaffel.BelletraDGVEditColumns = Nothing
-        Me.grdRabattStaffel.BelletraDGVRegistryKey = "ArtikelDetailsPreisgruppen_grdStaffelrabatte"
-        Me.grdRabattStaffel.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.Disabled
-        Me.grdRabattStaffel.BelletraDGVShowColumnsMenue = False
-        Me.grdRabattStaffel.BelletraEnableSystemContextMenu = False
+        Me.grdRabattStaffel.EvrovanDGVColsNotInvisible = Nothing
+        Me.grdRabattStaffel.EvrovanDGVEditColumns = Nothing
+        Me.grdRabattStaffel.EvrovanDGVRegistryKey = "ArtikelDetailsPreisgruppen_grdStaffelrabatte"
+        Me.grdRabattStaffel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
+        Me.grdRabattStaffel.EvrovanDGVShowColumnsMenue = False
+        Me.grdRabattStaffel.EvrovanEnableSystemContextMenu = False
         Me.grdRabattStaffel.TabIndex = 52
         '
         'Artikelident
@@ -196,8 +196,8 @@ Partial Class AdrDetailsGlobaleStaffelrabatte
         Me.ClientSize = New System.Drawing.Size(899, 445)
         Me.Controls.Add(Me.gbStaffelrabatte)
         Me.Name = "AdrDetailsGlobaleStaffelrabatte"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.Text = "ArtikelDetailsStaffelrabatt"
         Me.gbStaffelrabatte.ResumeLayout(False)
         CType(Me.bNavRabattstaffel, System.ComponentModel.ISupportInitialize).EndInit()
@@ -209,17 +209,17 @@ Partial Class AdrDetailsGlobaleStaffelrabatte
 
     End Sub
     Friend WithEvents gbStaffelrabatte As System.Windows.Forms.GroupBox
-    Friend WithEvents grdRabattStaffel As Belletra.Basis.Controls.BelletraDataGridView
-    Friend WithEvents bNavRabattstaffel As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents grdRabattStaffel As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bNavRabattstaffel As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents bsRabattstaffel As System.Windows.Forms.BindingSource
     Friend WithEvents ToolTip1 As ToolTip
-    Friend WithEvents BindingNavigatorDeleteItem As Basis.Controls.BelletraSmallToolStripButton
-    Friend WithEvents cmd_AddEntry As Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents BindingNavigatorDeleteItem As Quatero.Controls.EvrovanSmallToolStripButton
+    Friend WithEvents cmd_AddEntry As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents Artikelident As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents AbMenge As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Rabatt As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents RundungAuf As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents cmdSave As Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents cmdSave As Quatero.Controls.EvrovanSmallToolStripButton
 End Class

@@ -1,17 +1,17 @@
 Public Class AdrDetailsGlobaleStaffelrabatte
-    Inherits Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
 
-    Private m_SqlRe As Basis.Datenbank.SqlConnectResult
+    Private m_SqlRe As Quatero.Basis.Datenbank.SqlConnectResult
 
     Public Sub New()
 
         ' Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()
 
-        BelletraFormAutoBackColorEnabled = False
-        BelletraFormControlsEnabledSetzen = True
-        BelletraFormMouseDownEnabled = True
+        EvrovanFormAutoBackColorEnabled = False
+        EvrovanFormControlsEnabledSetzen = True
+        EvrovanFormMouseDownEnabled = True
 
         BackColor = System.Drawing.Color.Transparent
         LoadData()
@@ -59,7 +59,7 @@ Public Class AdrDetailsGlobaleStaffelrabatte
 
     Private Sub Löschen()
 
-        If Basis.Forms.BelletraMsgBox.Show("Aktuellen Datensatz wirklich löschen?", Basis.Forms.BelletraMsgBoxStyle.DefaultYesButton Or Basis.Forms.BelletraMsgBoxStyle.Question, "Löschen", "Nicht löschen", "ArtikelDetailsPreisgrupen", "Löschen", "Frage") = Basis.Forms.BelletraMsgBoxResult.Yes Then
+        If Quatero.Basis.Forms.EvrovanMsgBox.Show("Aktuellen Datensatz wirklich löschen?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.DefaultButtonYes Or Quatero.Basis.Forms.EvrovanMsgBoxStyle.PictureInformation, "Löschen", "Nicht löschen", "ArtikelDetailsPreisgrupen", "Löschen", "Frage") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
             Call Me.bsRabattstaffel.RemoveCurrent()
             setDeleteItemsEnabled()
         End If
@@ -76,7 +76,7 @@ Public Class AdrDetailsGlobaleStaffelrabatte
                 ' The edited row is skipped so it does not match itself; a repeated quantity is
                 ' set to 0 rather than rejected.
                 If Me.grdRabattStaffel.Rows(i).Cells(e.ColumnIndex).Value = Me.grdRabattStaffel.Rows(e.RowIndex).Cells(e.ColumnIndex).Value And i <> e.RowIndex Then
-                    Basis.Forms.BelletraMsgBox.Show("Diese Menge wurde für diesen Artikel schon eingegeben. Menge wird auf 0 gesetzt")
+                    Quatero.Basis.Forms.EvrovanMsgBox.Show("Diese Menge wurde für diesen Artikel schon eingegeben. Menge wird auf 0 gesetzt")
                     Me.grdRabattStaffel.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = 0
 
                 End If

@@ -1,13 +1,13 @@
 Partial Class AdrDetailsKonto
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     Friend WithEvents grpKontoverbindung As System.Windows.Forms.GroupBox
     Friend WithEvents lblBankeinzug As System.Windows.Forms.Label
     Friend WithEvents chkBankeinzug As System.Windows.Forms.CheckBox
-    Friend WithEvents txtInhaber As Basis.Controls.BelletraTextBox
-    Friend WithEvents txtKontoNr As Basis.Controls.BelletraTextBox
-    Friend WithEvents txtBLZ As Basis.Controls.BelletraTextBox
-    Friend WithEvents txtBankname As Basis.Controls.BelletraTextBox
+    Friend WithEvents txtInhaber As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtKontoNr As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtBLZ As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtBankname As Quatero.Controls.EvrovanTextBox
     Friend WithEvents lblBLZ As System.Windows.Forms.Label
     Friend WithEvents lblKontoNr As System.Windows.Forms.Label
     Friend WithEvents lblInhaber As System.Windows.Forms.Label
@@ -17,9 +17,9 @@ Partial Class AdrDetailsKonto
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents chkMahnen As System.Windows.Forms.CheckBox
-    Friend WithEvents txtSkontoSatz_Regie As Basis.Controls.BelletraTextBox
-    Friend WithEvents txtSkontoZiel_Regie As Basis.Controls.BelletraTextBox
-    Friend WithEvents txtZahlungsZiel_Regie As Basis.Controls.BelletraTextBox
+    Friend WithEvents txtSkontoSatz_Regie As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtSkontoZiel_Regie As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtZahlungsZiel_Regie As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
@@ -27,25 +27,25 @@ Partial Class AdrDetailsKonto
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Label9 As System.Windows.Forms.Label
-    Friend WithEvents txtRegieRabatt As Basis.Controls.BelletraTextBox
-    Friend WithEvents txtFiBuKonto As Basis.Controls.BelletraTextBox
+    Friend WithEvents txtRegieRabatt As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtFiBuKonto As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label17 As System.Windows.Forms.Label
-    Friend WithEvents cmbBonitätsampel As Basis.Controls.BelletraComboBox
-    Friend WithEvents txtRechnungsKopien As Basis.Controls.BelletraTextBox
-    Friend WithEvents btnNext As Basis.Controls.BelletraButton
-    Friend WithEvents btnPrev As Basis.Controls.BelletraButton
+    Friend WithEvents cmbBonitätsampel As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents txtRechnungsKopien As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
     Friend WithEvents btnEnabledStatus As System.Windows.Forms.Button
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents btnIBANBerechnen As Basis.Controls.BelletraButton
-    Friend WithEvents txtRabattLimit As Basis.Controls.BelletraTextBox
+    Friend WithEvents btnIBANBerechnen As Quatero.Controls.EvrovanButton
+    Friend WithEvents txtRabattLimit As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents txtKreditlimit As Basis.Controls.BelletraTextBox
+    Friend WithEvents txtKreditlimit As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label7 As System.Windows.Forms.Label
-    Friend WithEvents txtUmsatzSteuerID As Basis.Controls.BelletraTextBox
-    Friend WithEvents btnGutschriftErzeugen As Basis.Controls.BelletraButton
-    Friend WithEvents txtAktuellesGuthaben As Basis.Controls.BelletraTextBox
+    Friend WithEvents txtUmsatzSteuerID As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents btnGutschriftErzeugen As Quatero.Controls.EvrovanButton
+    Friend WithEvents txtAktuellesGuthaben As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label14 As System.Windows.Forms.Label
-    Friend WithEvents txtJahresGuthaben As Basis.Controls.BelletraTextBox
+    Friend WithEvents txtJahresGuthaben As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents chkKundendatenBlattGedruckt As System.Windows.Forms.CheckBox
     Friend WithEvents chkProPosNeueRg As System.Windows.Forms.CheckBox
@@ -55,12 +55,12 @@ Partial Class AdrDetailsKonto
     Friend WithEvents Label15 As System.Windows.Forms.Label
     Friend WithEvents grdKostenstellen As System.Windows.Forms.DataGridView
     Friend WithEvents bsKostenstellen As System.Windows.Forms.BindingSource
-    Friend WithEvents txtMandatsreferenznummer As Basis.Controls.BelletraTextBox
+    Friend WithEvents txtMandatsreferenznummer As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label16 As System.Windows.Forms.Label
-    Friend WithEvents btnNeueMandatNr As Basis.Controls.BelletraButton
-    Friend WithEvents txtIBAN As Basis.Controls.BelletraMaskedTextBox
-    Friend WithEvents txtBIC As Basis.Controls.BelletraMaskedTextBox
-    Friend WithEvents cmd_AmpelBearbeiten As Basis.Controls.BelletraButton
+    Friend WithEvents btnNeueMandatNr As Quatero.Controls.EvrovanButton
+    Friend WithEvents txtIBAN As Quatero.Controls.EvrovanMaskedTextBox
+    Friend WithEvents txtBIC As Quatero.Controls.EvrovanMaskedTextBox
+    Friend WithEvents cmd_AmpelBearbeiten As Quatero.Controls.EvrovanButton
     Friend WithEvents chkKeinRabattAufAbos As System.Windows.Forms.CheckBox
-    Friend WithEvents cmd_getFibuKontoNr As Basis.Controls.BelletraButton
+    Friend WithEvents cmd_getFibuKontoNr As Quatero.Controls.EvrovanButton
 End Class

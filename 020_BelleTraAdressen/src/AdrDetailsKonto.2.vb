@@ -12,7 +12,7 @@ Imports Belletra.Basis.Variables
 Imports Belletra.Basis.FakturaEnums
 
 Partial Public Class AdrDetailsKonto
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
     Implements IAdrDetailForm
 
 #Region "Declarations"
@@ -31,18 +31,18 @@ Partial Public Class AdrDetailsKonto
         ' Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()
 
-        MyBase.BelletraFormAutoBackColorEnabled = False
-        MyBase.BelletraFormControlsEnabledSetzen = True
+        MyBase.EvrovanFormAutoBackColorEnabled = False
+        MyBase.EvrovanFormControlsEnabledSetzen = True
         ' The navigation buttons are kept out of the base form's automatic enabled setting.
-        MyBase.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
-        MyBase.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
-        MyBase.BelletraFormMouseDownEnabled = True
-        MyBase.BelletraFormMouseDownOption.MouseDownEvent = New MouseEventHandler(AddressOf Form_MouseDown)
+        MyBase.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
+        MyBase.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
+        MyBase.EvrovanFormMouseDownEnabled = True
+        MyBase.EvrovanFormMouseDownOption.MouseDownEvent = New MouseEventHandler(AddressOf Form_MouseDown)
 
         Me.BackColor = Color.Transparent
         ' The navigation buttons are also excluded from the base form's Enter-as-Tab handling.
-        MyBase.BelletraFormTabWithEnterExcludeControls.Add(btnNext)
-        MyBase.BelletraFormTabWithEnterExcludeControls.Add(btnPrev)
+        MyBase.EvrovanFormTabWithEnterExcludeControls.Add(btnNext)
+        MyBase.EvrovanFormTabWithEnterExcludeControls.Add(btnPrev)
         cmd_AmpelBearbeiten.Visible = True
         m_Adresse = nAdresse   'verweis auf das class aus Adressehandler
         m_MainForm = nMainForm 'verweis auf form..

@@ -1,9 +1,9 @@
 Option Explicit On
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
 
 Partial Public Class AdrDetailsKonto
-    Inherits Forms.BelletraForm
+    Inherits Forms.EvrovanForm
     Implements IAdrDetailForm
 
 #Region "Klassenvariablen"
@@ -15,13 +15,13 @@ Partial Public Class AdrDetailsKonto
         ' Blank input skips the duplicate check.
         If Me.txtFiBuKonto.Text.Trim <> "" Then
             ' Prüfen ob FibuKontonummer bereits von anderem Kunden verwendet wurde
-            Dim FibuKontonummerCount As Integer = UtilInt.NZ(Basis.Datenbank.SQLConnect.DCount("FibuKontonummer", "Adressen", "FibuKontonummer='" & Me.txtFiBuKonto.Text.Replace("'", "''") & "'"), 0)
+            Dim FibuKontonummerCount As Integer = UtilInt.NZ(Quatero.Basis.Datenbank.SQLConnect.DCount("FibuKontonummer", "Adressen", "FibuKontonummer='" & Me.txtFiBuKonto.Text.Replace("'", "''") & "'"), 0)
             If FibuKontonummerCount > 0 Then
                 ' If several addresses share the number, only one of them is returned. When that
                 ' one is the current address, no warning appears.
-                Dim FibuKontonummerExistentNummer As Integer = UtilInt.NZ(Basis.Datenbank.SQLConnect.DLookUp("Nummer", "Adressen", "FibuKontonummer='" & Me.txtFiBuKonto.Text.Replace("'", "''") & "'"), 0)
+                Dim FibuKontonummerExistentNummer As Integer = UtilInt.NZ(Quatero.Basis.Datenbank.SQLConnect.DLookUp("Nummer", "Adressen", "FibuKontonummer='" & Me.txtFiBuKonto.Text.Replace("'", "''") & "'"), 0)
                 If FibuKontonummerExistentNummer <> Me.m_Adresse.Nummer Then
-                    If Basis.Forms.BelletraMsgBox.Show("Achtung, diese FibuKontonummer ist bereits beim Kunden " & FibuKontonummerExistentNummer.ToString & " vergeben. Soll Sie Trozdem verwendet werden.", Basis.Forms.BelletraMsgBoxStyle.YesNo, "Trozdem Verwenden", "Abbrechen") = Forms.BelletraMsgBoxResult.No Then
+                    If Quatero.Basis.Forms.EvrovanMsgBox.Show("Achtung, diese FibuKontonummer ist bereits beim Kunden " & FibuKontonummerExistentNummer.ToString & " vergeben. Soll Sie Trozdem verwendet werden.", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Trozdem Verwenden", "Abbrechen") = Forms.EvrovanMsgBoxResult.EvrovanNo Then
                         ' Declining clears the field, so the duplicate number is not kept.
                         Me.txtFiBuKonto.Text = ""
                     End If
@@ -45,7 +45,7 @@ Partial Public Class AdrDetailsKonto
             ' Empty or non-numeric text throws here and lands in the catch.
             Me.txtRegieRabatt_Binding.Text = Me.txtRegieRabatt.Text.Replace("%", "").Trim / 100
         Catch ex As Exception
-            Forms.BelletraMsgBox.Show("Ungültige Eingabe, Text wird auf 0 gesetzt")
+            Forms.EvrovanMsgBox.Show("Ungültige Eingabe, Text wird auf 0 gesetzt")
             Me.txtRegieRabatt.Text = "0"
             Me.txtRegieRabatt_Binding.Text = Me.txtRegieRabatt.Text.Replace("%", "").Trim / 100
 
@@ -59,7 +59,7 @@ Partial Public Class AdrDetailsKonto
         Try
             Me.txtSkontoSatz_Regie_Binding.Text = Me.txtSkontoSatz_Regie.Text.Replace("%", "").Trim / 100
         Catch ex As Exception
-            Forms.BelletraMsgBox.Show("Ungültige Eingabe, Text wird auf 0 gesetzt")
+            Forms.EvrovanMsgBox.Show("Ungültige Eingabe, Text wird auf 0 gesetzt")
             Me.txtSkontoSatz_Regie.Text = "0"
             Me.txtSkontoSatz_Regie_Binding.Text = Me.txtSkontoSatz_Regie.Text.Replace("%", "").Trim / 100
         End Try
@@ -155,9 +155,9 @@ Partial Public Class AdrDetailsKonto
         ' m_DatenGeladen is True, so setting the value programmatically while it is False stays
         ' quiet.
         If Me.cmbBonArt.SelectedIndex = 1 AndAlso UtilString.IsStringLeer(Me.m_Adresse.eMail) AndAlso m_DatenGeladen Then
-            Forms.BelletraMsgBox.Show("Achtung: Email-Adresse fehlt. Bitte vergessen sie nicht dem Kunden eine Email-Adresse zu hinterlegen", Forms.BelletraMsgBoxStyle.OkOnly, "Email-Adresse fehlt")
+            Forms.EvrovanMsgBox.Show("Achtung: Email-Adresse fehlt. Bitte vergessen sie nicht dem Kunden eine Email-Adresse zu hinterlegen", Forms.EvrovanMsgBoxStyle.ButtonOKOnly, "Email-Adresse fehlt")
         ElseIf Me.cmbBonArt.SelectedIndex = 2 AndAlso Not Variables.GlobalVar.SMS_Modul_Aktiv AndAlso m_DatenGeladen Then
-            Forms.BelletraMsgBox.Show("Achtung: SMS-Modul ist nicht aktiv. Eingabe wird rückgängig gemacht.", Forms.BelletraMsgBoxStyle.OkOnly, "SMS Modul nicht aktiv")
+            Forms.EvrovanMsgBox.Show("Achtung: SMS-Modul ist nicht aktiv. Eingabe wird rückgängig gemacht.", Forms.EvrovanMsgBoxStyle.ButtonOKOnly, "SMS Modul nicht aktiv")
             ' The reset raises this event again, but index 0 matches neither branch.
             Me.cmbBonArt.SelectedIndex = 0
         End If
@@ -165,7 +165,7 @@ Partial Public Class AdrDetailsKonto
 
     Private Sub chkBeiRechnungImmerPdfErstellen_CheckedChanged(sender As Object, e As EventArgs) Handles chkBeiRechnungImmerPdfErstellen.CheckedChanged
         If Not chkBeiRechnungImmerPdfErstellen.Checked Then
-            Forms.BelletraMsgBox.Show("PDF werden seit Juli 2021 immer mit erstellt. Das Deaktivieren ist nicht möglich.", Forms.BelletraMsgBoxStyle.Information)
+            Forms.EvrovanMsgBox.Show("PDF werden seit Juli 2021 immer mit erstellt. Das Deaktivieren ist nicht möglich.", Forms.EvrovanMsgBoxStyle.PictureInformation)
             ' Re-checking raises CheckedChanged again, but the box is then checked, so the message
             ' is not repeated.
             chkBeiRechnungImmerPdfErstellen.Checked = True

@@ -1,5 +1,5 @@
 Partial Class AdrDetailsKonto
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
 
     'Hinweis: Die folgende Prozedur ist für den Windows-Formular-Designer erforderlich.
@@ -10,86 +10,86 @@ Partial Class AdrDetailsKonto
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrDetailsKonto))
         Me.grpKontoverbindung = New System.Windows.Forms.GroupBox()
-        Me.txtBIC = New Belletra.Basis.Controls.BelletraMaskedTextBox()
-        Me.txtIBAN = New Belletra.Basis.Controls.BelletraMaskedTextBox()
-        Me.btnNeueMandatNr = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnIBANBerechnen = New Belletra.Basis.Controls.BelletraButton()
+        Me.txtBIC = New Quatero.Controls.EvrovanMaskedTextBox()
+        Me.txtIBAN = New Quatero.Controls.EvrovanMaskedTextBox()
+        Me.btnNeueMandatNr = New Quatero.Controls.EvrovanButton()
+        Me.btnIBANBerechnen = New Quatero.Controls.EvrovanButton()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.txtMandatsreferenznummer = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtMandatsreferenznummer = New Quatero.Controls.EvrovanTextBox()
         Me.Label16 = New System.Windows.Forms.Label()
-        Me.txtInhaber = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtInhaber = New Quatero.Controls.EvrovanTextBox()
         Me.lblInhaber = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.lblBankeinzug = New System.Windows.Forms.Label()
         Me.chkBankeinzug = New System.Windows.Forms.CheckBox()
-        Me.txtKontoNr = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtBLZ = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtBankname = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtKontoNr = New Quatero.Controls.EvrovanTextBox()
+        Me.txtBLZ = New Quatero.Controls.EvrovanTextBox()
+        Me.txtBankname = New Quatero.Controls.EvrovanTextBox()
         Me.lblBLZ = New System.Windows.Forms.Label()
         Me.lblKontoNr = New System.Windows.Forms.Label()
         Me.lblBankname = New System.Windows.Forms.Label()
         Me.grpZahlungsbedingungen = New System.Windows.Forms.GroupBox()
-        Me.EditGlobaleStaffelrabatte = New Belletra.Basis.Controls.BelletraButton()
+        Me.EditGlobaleStaffelrabatte = New Quatero.Controls.EvrovanButton()
         Me.chkStaffelrabattAktiv = New System.Windows.Forms.CheckBox()
         Me.chkKeinRabattAufAbos = New System.Windows.Forms.CheckBox()
-        Me.txtKreditlimit = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtKreditlimit = New Quatero.Controls.EvrovanTextBox()
         Me.Label7 = New System.Windows.Forms.Label()
-        Me.txtRabattLimit = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtRabattLimit = New Quatero.Controls.EvrovanTextBox()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.btnEnabledStatus = New System.Windows.Forms.Button()
-        Me.txtRegieRabatt = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtRegieRabatt = New Quatero.Controls.EvrovanTextBox()
         Me.Label8 = New System.Windows.Forms.Label()
         Me.chkMahnen = New System.Windows.Forms.CheckBox()
         Me.Label10 = New System.Windows.Forms.Label()
-        Me.txtSkontoSatz_Regie = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtSkontoZiel_Regie = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtZahlungsZiel_Regie = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtSkontoSatz_Regie = New Quatero.Controls.EvrovanTextBox()
+        Me.txtSkontoZiel_Regie = New Quatero.Controls.EvrovanTextBox()
+        Me.txtZahlungsZiel_Regie = New Quatero.Controls.EvrovanTextBox()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
-        Me.txtSkontoSatz_Regie_Binding = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtRegieRabatt_Binding = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtSkontoSatz_Regie_Binding = New Quatero.Controls.EvrovanTextBox()
+        Me.txtRegieRabatt_Binding = New Quatero.Controls.EvrovanTextBox()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.txt_EndpointID = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txt_EndpointID = New Quatero.Controls.EvrovanTextBox()
         Me.Label26 = New System.Windows.Forms.Label()
         Me.check_RechnungenAnHauptadressNummer = New System.Windows.Forms.CheckBox()
-        Me.txtGegenkonto_Voll = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtGegenkonto_Voll = New Quatero.Controls.EvrovanTextBox()
         Me.lblGegenKto_Voll = New System.Windows.Forms.Label()
-        Me.txtGegenkonto_Halb = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtGegenkonto_Halb = New Quatero.Controls.EvrovanTextBox()
         Me.lblGegenKto_Halb = New System.Windows.Forms.Label()
-        Me.txtGegenkonto_Ohne = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtGegenkonto_Ohne = New Quatero.Controls.EvrovanTextBox()
         Me.Label25 = New System.Windows.Forms.Label()
         Me.Label24 = New System.Windows.Forms.Label()
         Me.cmb_XrechnungVariante = New System.Windows.Forms.ComboBox()
         Me.check_ImmerXRechnung = New System.Windows.Forms.CheckBox()
-        Me.btnNext = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnPrev = New Belletra.Basis.Controls.BelletraButton()
-        Me.txt_Kennung = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.btnNext = New Quatero.Controls.EvrovanButton()
+        Me.btnPrev = New Quatero.Controls.EvrovanButton()
+        Me.txt_Kennung = New Quatero.Controls.EvrovanTextBox()
         Me.Label23 = New System.Windows.Forms.Label()
         Me.Label22 = New System.Windows.Forms.Label()
-        Me.cmbBonArt = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.txt_LeitwegID = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.cmbBonArt = New Quatero.Controls.EvrovanComboBox()
+        Me.txt_LeitwegID = New Quatero.Controls.EvrovanTextBox()
         Me.Label21 = New System.Windows.Forms.Label()
         Me.lblLieferantPreisbasis = New System.Windows.Forms.Label()
-        Me.cmbLieferantPreisBasis = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbLieferantPreisBasis = New Quatero.Controls.EvrovanComboBox()
         Me.Label20 = New System.Windows.Forms.Label()
-        Me.cmbPreisgruppenTyp = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbPreisgruppenTyp = New Quatero.Controls.EvrovanComboBox()
         Me.Label19 = New System.Windows.Forms.Label()
-        Me.cmbPreisgruppe = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbPreisgruppe = New Quatero.Controls.EvrovanComboBox()
         Me.chkBeiRechnungImmerPdfErstellen = New System.Windows.Forms.CheckBox()
         Me.cmbFakturaTyp = New System.Windows.Forms.ComboBox()
         Me.lblFakturaTyp = New System.Windows.Forms.Label()
-        Me.txtLieferscheinKopien = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtLieferscheinKopien = New Quatero.Controls.EvrovanTextBox()
         Me.Label18 = New System.Windows.Forms.Label()
         Me.chkRgVierNachkommastellen = New System.Windows.Forms.CheckBox()
-        Me.cmd_getFibuKontoNr = New Belletra.Basis.Controls.BelletraButton()
-        Me.cmd_AmpelBearbeiten = New Belletra.Basis.Controls.BelletraButton()
+        Me.cmd_getFibuKontoNr = New Quatero.Controls.EvrovanButton()
+        Me.cmd_AmpelBearbeiten = New Quatero.Controls.EvrovanButton()
         Me.Label15 = New System.Windows.Forms.Label()
         Me.grdKostenstellen = New System.Windows.Forms.DataGridView()
-        Me.btnGutschriftErzeugen = New Belletra.Basis.Controls.BelletraButton()
-        Me.txtAktuellesGuthaben = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.btnGutschriftErzeugen = New Quatero.Controls.EvrovanButton()
+        Me.txtAktuellesGuthaben = New Quatero.Controls.EvrovanTextBox()
         Me.Label14 = New System.Windows.Forms.Label()
-        Me.txtJahresGuthaben = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtJahresGuthaben = New Quatero.Controls.EvrovanTextBox()
         Me.Label13 = New System.Windows.Forms.Label()
         Me.chkKundendatenBlattGedruckt = New System.Windows.Forms.CheckBox()
         Me.chkProPosNeueRg = New System.Windows.Forms.CheckBox()
@@ -97,12 +97,12 @@ Partial Class AdrDetailsKonto
         Me.chkOrganschaft = New System.Windows.Forms.CheckBox()
         Me.chkAutomatischeRg = New System.Windows.Forms.CheckBox()
         Me.chkFirmenkunde = New System.Windows.Forms.CheckBox()
-        Me.txtUmsatzSteuerID = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtUmsatzSteuerID = New Quatero.Controls.EvrovanTextBox()
         Me.Label11 = New System.Windows.Forms.Label()
-        Me.txtRechnungsKopien = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtRechnungsKopien = New Quatero.Controls.EvrovanTextBox()
         Me.Label17 = New System.Windows.Forms.Label()
-        Me.cmbBonitätsampel = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.txtFiBuKonto = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.cmbBonitätsampel = New Quatero.Controls.EvrovanComboBox()
+        Me.txtFiBuKonto = New Quatero.Controls.EvrovanTextBox()
         Me.Label12 = New System.Windows.Forms.Label()
         Me.Label9 = New System.Windows.Forms.Label()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
@@ -149,7 +149,7 @@ Partial Class AdrDetailsKonto
         Me.txtBIC.ResetOnSpace = False
         Me.txtBIC.Size = New System.Drawing.Size(242, 20)
         Me.txtBIC.TabIndex = 4
-        Me.txtBIC.BelletraDataBoundAutoReplaceBlanks = True
+        Me.txtBIC.EvrovanDataBoundAutoReplaceBlanks = True
         '
         'txtIBAN
         '
@@ -159,7 +159,7 @@ Partial Class AdrDetailsKonto
         Me.txtIBAN.Name = "txtIBAN"
         Me.txtIBAN.Size = New System.Drawing.Size(242, 20)
         Me.txtIBAN.TabIndex = 3
-        Me.txtIBAN.BelletraDataBoundAutoReplaceBlanks = True
+        Me.txtIBAN.EvrovanDataBoundAutoReplaceBlanks = True
         '
         'btnNeueMandatNr
         '
@@ -183,9 +183,9 @@ Partial Class AdrDetailsKonto
         Me.btnNeueMandatNr.Belletra_BorderRadius = 0
         Me.btnNeueMandatNr.Belletra_BorderSize = 1
         Me.btnNeueMandatNr.Belletra_UseCustomFlatDesign = False
-        Me.btnNeueMandatNr.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Small
-        Me.btnNeueMandatNr.BelletraClickOnEnter = False
-        Me.btnNeueMandatNr.BelletraImageKey = "plus"
+        Me.btnNeueMandatNr.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnNeueMandatNr.EvrovanClickOnEnter = False
+        Me.btnNeueMandatNr.EvrovanImageKey = "plus"
         Me.btnNeueMandatNr.Visible = False
         '
         'btnIBANBerechnen
@@ -211,9 +211,9 @@ Partial Class AdrDetailsKonto
         Me.btnIBANBerechnen.Belletra_BorderRadius = 0
         Me.btnIBANBerechnen.Belletra_BorderSize = 1
         Me.btnIBANBerechnen.Belletra_UseCustomFlatDesign = False
-        Me.btnIBANBerechnen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Small
-        Me.btnIBANBerechnen.BelletraClickOnEnter = False
-        Me.btnIBANBerechnen.BelletraImageKey = "Bank"
+        Me.btnIBANBerechnen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnIBANBerechnen.EvrovanClickOnEnter = False
+        Me.btnIBANBerechnen.EvrovanImageKey = "Bank"
         '
         'Label1
         '
@@ -231,16 +231,16 @@ Partial Class AdrDetailsKonto
         Me.txtMandatsreferenznummer.Name = "txtMandatsreferenznummer"
         Me.txtMandatsreferenznummer.Size = New System.Drawing.Size(124, 20)
         Me.txtMandatsreferenznummer.TabIndex = 6
-        Me.txtMandatsreferenznummer.BelletraDataBoundProzentBox = False
-        Me.txtMandatsreferenznummer.BelletraFormatEnabled = False
-        Me.txtMandatsreferenznummer.BelletraFormatString = "#,##0.00"
-        Me.txtMandatsreferenznummer.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txtMandatsreferenznummer.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtMandatsreferenznummer.BelletraOnFocusTextSelected = False
-        Me.txtMandatsreferenznummer.BelletraProzentAusgabeAktivieren = False
-        Me.txtMandatsreferenznummer.BelletraProzentText = "0,00000"
-        Me.txtMandatsreferenznummer.BelletraSetDefaultValue = True
-        Me.txtMandatsreferenznummer.BelletraWinContextMenuEnabled = True
+        Me.txtMandatsreferenznummer.EvrovanDataBoundProzentBox = False
+        Me.txtMandatsreferenznummer.EvrovanFormatEnabled = False
+        Me.txtMandatsreferenznummer.EvrovanFormatString = "#,##0.00"
+        Me.txtMandatsreferenznummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtMandatsreferenznummer.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtMandatsreferenznummer.EvrovanOnFocusTextSelected = False
+        Me.txtMandatsreferenznummer.EvrovanProzentAusgabeAktivieren = False
+        Me.txtMandatsreferenznummer.EvrovanProzentText = "0,00000"
+        Me.txtMandatsreferenznummer.EvrovanSetDefaultValue = True
+        Me.txtMandatsreferenznummer.EvrovanWinContextMenuEnabled = True
         '
         'Label16
         '
@@ -258,16 +258,16 @@ Partial Class AdrDetailsKonto
         Me.txtInhaber.Name = "txtInhaber"
         Me.txtInhaber.Size = New System.Drawing.Size(242, 20)
         Me.txtInhaber.TabIndex = 5
-        Me.txtInhaber.BelletraDataBoundProzentBox = False
-        Me.txtInhaber.BelletraFormatEnabled = False
-        Me.txtInhaber.BelletraFormatString = "#,##0.00"
-        Me.txtInhaber.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txtInhaber.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtInhaber.BelletraOnFocusTextSelected = False
-        Me.txtInhaber.BelletraProzentAusgabeAktivieren = False
-        Me.txtInhaber.BelletraProzentText = "0,00000"
-        Me.txtInhaber.BelletraSetDefaultValue = True
-        Me.txtInhaber.BelletraWinContextMenuEnabled = True
+        Me.txtInhaber.EvrovanDataBoundProzentBox = False
+        Me.txtInhaber.EvrovanFormatEnabled = False
+        Me.txtInhaber.EvrovanFormatString = "#,##0.00"
+        Me.txtInhaber.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtInhaber.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtInhaber.EvrovanOnFocusTextSelected = False
+        Me.txtInhaber.EvrovanProzentAusgabeAktivieren = False
+        Me.txtInhaber.EvrovanProzentText = "0,00000"
+        Me.txtInhaber.EvrovanSetDefaultValue = True
+        Me.txtInhaber.EvrovanWinContextMenuEnabled = True
         '
         'lblInhaber
         '
@@ -314,16 +314,16 @@ Partial Class AdrDetailsKonto
         Me.txtKontoNr.Name = "txtKontoNr"
         Me.txtKontoNr.Size = New System.Drawing.Size(124, 20)
         Me.txtKontoNr.TabIndex = 2
-        Me.txtKontoNr.BelletraDataBoundProzentBox = False
-        Me.txtKontoNr.BelletraFormatEnabled = False
-        Me.txtKontoNr.BelletraFormatString = "#,##0.00"
-        Me.txtKontoNr.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txtKontoNr.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtKontoNr.BelletraOnFocusTextSelected = False
-        Me.txtKontoNr.BelletraProzentAusgabeAktivieren = False
-        Me.txtKontoNr.BelletraProzentText = "0,00000"
-        Me.txtKontoNr.BelletraSetDefaultValue = True
-        Me.txtKontoNr.BelletraWinContextMenuEnabled = True
+        Me.txtKontoNr.EvrovanDataBoundProzentBox = False
+        Me.txtKontoNr.EvrovanFormatEnabled = False
+        Me.txtKontoNr.EvrovanFormatString = "#,##0.00"
+        Me.txtKontoNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtKontoNr.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtKontoNr.EvrovanOnFocusTextSelected = False
+        Me.txtKontoNr.EvrovanProzentAusgabeAktivieren = False
+        Me.txtKontoNr.EvrovanProzentText = "0,00000"
+        Me.txtKontoNr.EvrovanSetDefaultValue = True
+        Me.txtKontoNr.EvrovanWinContextMenuEnabled = True
         '
         'txtBLZ
         '
@@ -332,16 +332,16 @@ Partial Class AdrDetailsKonto
         Me.txtBLZ.Name = "txtBLZ"
         Me.txtBLZ.Size = New System.Drawing.Size(124, 20)
         Me.txtBLZ.TabIndex = 1
-        Me.txtBLZ.BelletraDataBoundProzentBox = False
-        Me.txtBLZ.BelletraFormatEnabled = False
-        Me.txtBLZ.BelletraFormatString = "#,##0.00"
-        Me.txtBLZ.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txtBLZ.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtBLZ.BelletraOnFocusTextSelected = False
-        Me.txtBLZ.BelletraProzentAusgabeAktivieren = False
-        Me.txtBLZ.BelletraProzentText = "0,00000"
-        Me.txtBLZ.BelletraSetDefaultValue = True
-        Me.txtBLZ.BelletraWinContextMenuEnabled = True
+        Me.txtBLZ.EvrovanDataBoundProzentBox = False
+        Me.txtBLZ.EvrovanFormatEnabled = False
+        Me.txtBLZ.EvrovanFormatString = "#,##0.00"
+        Me.txtBLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtBLZ.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtBLZ.EvrovanOnFocusTextSelected = False
+        Me.txtBLZ.EvrovanProzentAusgabeAktivieren = False
+        Me.txtBLZ.EvrovanProzentText = "0,00000"
+        Me.txtBLZ.EvrovanSetDefaultValue = True
+        Me.txtBLZ.EvrovanWinContextMenuEnabled = True
         '
         'txtBankname
         '
@@ -350,16 +350,16 @@ Partial Class AdrDetailsKonto
         Me.txtBankname.Name = "txtBankname"
         Me.txtBankname.Size = New System.Drawing.Size(242, 20)
         Me.txtBankname.TabIndex = 0
-        Me.txtBankname.BelletraDataBoundProzentBox = False
-        Me.txtBankname.BelletraFormatEnabled = False
-        Me.txtBankname.BelletraFormatString = "#,##0.00"
-        Me.txtBankname.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txtBankname.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtBankname.BelletraOnFocusTextSelected = False
-        Me.txtBankname.BelletraProzentAusgabeAktivieren = False
-        Me.txtBankname.BelletraProzentText = "0,00000"
-        Me.txtBankname.BelletraSetDefaultValue = True
-        Me.txtBankname.BelletraWinContextMenuEnabled = True
+        Me.txtBankname.EvrovanDataBoundProzentBox = False
+        Me.txtBankname.EvrovanFormatEnabled = False
+        Me.txtBankname.EvrovanFormatString = "#,##0.00"
+        Me.txtBankname.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtBankname.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtBankname.EvrovanOnFocusTextSelected = False
+        Me.txtBankname.EvrovanProzentAusgabeAktivieren = False
+        Me.txtBankname.EvrovanProzentText = "0,00000"
+        Me.txtBankname.EvrovanSetDefaultValue = True
+        Me.txtBankname.EvrovanWinContextMenuEnabled = True
         '
         'lblBLZ
         '
@@ -441,9 +441,9 @@ Partial Class AdrDetailsKonto
         Me.EditGlobaleStaffelrabatte.Belletra_BorderRadius = 0
         Me.EditGlobaleStaffelrabatte.Belletra_BorderSize = 1
         Me.EditGlobaleStaffelrabatte.Belletra_UseCustomFlatDesign = False
-        Me.EditGlobaleStaffelrabatte.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Small
-        Me.EditGlobaleStaffelrabatte.BelletraClickOnEnter = False
-        Me.EditGlobaleStaffelrabatte.BelletraImageKey = "Bearbeiten"
+        Me.EditGlobaleStaffelrabatte.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.EditGlobaleStaffelrabatte.EvrovanClickOnEnter = False
+        Me.EditGlobaleStaffelrabatte.EvrovanImageKey = "Bearbeiten"
         '
         'chkStaffelrabattAktiv
         '
@@ -472,16 +472,16 @@ Partial Class AdrDetailsKonto
         Me.txtKreditlimit.Size = New System.Drawing.Size(79, 20)
         Me.txtKreditlimit.TabIndex = 4
         Me.txtKreditlimit.Text = "0.00"
-        Me.txtKreditlimit.BelletraDataBoundProzentBox = False
-        Me.txtKreditlimit.BelletraFormatEnabled = True
-        Me.txtKreditlimit.BelletraFormatString = "#,##0.00"
-        Me.txtKreditlimit.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txtKreditlimit.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtKreditlimit.BelletraOnFocusTextSelected = False
-        Me.txtKreditlimit.BelletraProzentAusgabeAktivieren = False
-        Me.txtKreditlimit.BelletraProzentText = "0,00000"
-        Me.txtKreditlimit.BelletraSetDefaultValue = True
-        Me.txtKreditlimit.BelletraWinContextMenuEnabled = True
+        Me.txtKreditlimit.EvrovanDataBoundProzentBox = False
+        Me.txtKreditlimit.EvrovanFormatEnabled = True
+        Me.txtKreditlimit.EvrovanFormatString = "#,##0.00"
+        Me.txtKreditlimit.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtKreditlimit.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtKreditlimit.EvrovanOnFocusTextSelected = False
+        Me.txtKreditlimit.EvrovanProzentAusgabeAktivieren = False
+        Me.txtKreditlimit.EvrovanProzentText = "0,00000"
+        Me.txtKreditlimit.EvrovanSetDefaultValue = True
+        Me.txtKreditlimit.EvrovanWinContextMenuEnabled = True
         '
         'Label7
         '
@@ -499,16 +499,16 @@ Partial Class AdrDetailsKonto
         Me.txtRabattLimit.Size = New System.Drawing.Size(79, 20)
         Me.txtRabattLimit.TabIndex = 3
         Me.txtRabattLimit.Text = "0.00"
-        Me.txtRabattLimit.BelletraDataBoundProzentBox = False
-        Me.txtRabattLimit.BelletraFormatEnabled = True
-        Me.txtRabattLimit.BelletraFormatString = "#,##0.00"
-        Me.txtRabattLimit.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txtRabattLimit.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtRabattLimit.BelletraOnFocusTextSelected = False
-        Me.txtRabattLimit.BelletraProzentAusgabeAktivieren = False
-        Me.txtRabattLimit.BelletraProzentText = "0,00000"
-        Me.txtRabattLimit.BelletraSetDefaultValue = True
-        Me.txtRabattLimit.BelletraWinContextMenuEnabled = True
+        Me.txtRabattLimit.EvrovanDataBoundProzentBox = False
+        Me.txtRabattLimit.EvrovanFormatEnabled = True
+        Me.txtRabattLimit.EvrovanFormatString = "#,##0.00"
+        Me.txtRabattLimit.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtRabattLimit.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtRabattLimit.EvrovanOnFocusTextSelected = False
+        Me.txtRabattLimit.EvrovanProzentAusgabeAktivieren = False
+        Me.txtRabattLimit.EvrovanProzentText = "0,00000"
+        Me.txtRabattLimit.EvrovanSetDefaultValue = True
+        Me.txtRabattLimit.EvrovanWinContextMenuEnabled = True
         '
         'Label3
         '
@@ -540,16 +540,16 @@ Partial Class AdrDetailsKonto
         Me.txtRegieRabatt.Size = New System.Drawing.Size(79, 20)
         Me.txtRegieRabatt.TabIndex = 5
         Me.txtRegieRabatt.Text = "0,00"
-        Me.txtRegieRabatt.BelletraDataBoundProzentBox = False
-        Me.txtRegieRabatt.BelletraFormatEnabled = False
-        Me.txtRegieRabatt.BelletraFormatString = "#,##0.00"
-        Me.txtRegieRabatt.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txtRegieRabatt.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtRegieRabatt.BelletraOnFocusTextSelected = False
-        Me.txtRegieRabatt.BelletraProzentAusgabeAktivieren = False
-        Me.txtRegieRabatt.BelletraProzentText = "0,00000"
-        Me.txtRegieRabatt.BelletraSetDefaultValue = True
-        Me.txtRegieRabatt.BelletraWinContextMenuEnabled = True
+        Me.txtRegieRabatt.EvrovanDataBoundProzentBox = False
+        Me.txtRegieRabatt.EvrovanFormatEnabled = False
+        Me.txtRegieRabatt.EvrovanFormatString = "#,##0.00"
+        Me.txtRegieRabatt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtRegieRabatt.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtRegieRabatt.EvrovanOnFocusTextSelected = False
+        Me.txtRegieRabatt.EvrovanProzentAusgabeAktivieren = False
+        Me.txtRegieRabatt.EvrovanProzentText = "0,00000"
+        Me.txtRegieRabatt.EvrovanSetDefaultValue = True
+        Me.txtRegieRabatt.EvrovanWinContextMenuEnabled = True
         '
         'Label8
         '
@@ -591,16 +591,16 @@ Partial Class AdrDetailsKonto
         Me.txtSkontoSatz_Regie.Size = New System.Drawing.Size(79, 20)
         Me.txtSkontoSatz_Regie.TabIndex = 2
         Me.txtSkontoSatz_Regie.Text = "0,00"
-        Me.txtSkontoSatz_Regie.BelletraDataBoundProzentBox = False
-        Me.txtSkontoSatz_Regie.BelletraFormatEnabled = False
-        Me.txtSkontoSatz_Regie.BelletraFormatString = "#,##0.00"
-        Me.txtSkontoSatz_Regie.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txtSkontoSatz_Regie.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtSkontoSatz_Regie.BelletraOnFocusTextSelected = False
-        Me.txtSkontoSatz_Regie.BelletraProzentAusgabeAktivieren = False
-        Me.txtSkontoSatz_Regie.BelletraProzentText = "0,00000"
-        Me.txtSkontoSatz_Regie.BelletraSetDefaultValue = True
-        Me.txtSkontoSatz_Regie.BelletraWinContextMenuEnabled = True
+        Me.txtSkontoSatz_Regie.EvrovanDataBoundProzentBox = False
+        Me.txtSkontoSatz_Regie.EvrovanFormatEnabled = False
+        Me.txtSkontoSatz_Regie.EvrovanFormatString = "#,##0.00"
+        Me.txtSkontoSatz_Regie.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtSkontoSatz_Regie.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtSkontoSatz_Regie.EvrovanOnFocusTextSelected = False
+        Me.txtSkontoSatz_Regie.EvrovanProzentAusgabeAktivieren = False
+        Me.txtSkontoSatz_Regie.EvrovanProzentText = "0,00000"
+        Me.txtSkontoSatz_Regie.EvrovanSetDefaultValue = True
+        Me.txtSkontoSatz_Regie.EvrovanWinContextMenuEnabled = True
         '
         'txtSkontoZiel_Regie
         '
@@ -608,16 +608,16 @@ Partial Class AdrDetailsKonto
         Me.txtSkontoZiel_Regie.Name = "txtSkontoZiel_Regie"
         Me.txtSkontoZiel_Regie.Size = New System.Drawing.Size(79, 20)
         Me.txtSkontoZiel_Regie.TabIndex = 1
-        Me.txtSkontoZiel_Regie.BelletraDataBoundProzentBox = False
-        Me.txtSkontoZiel_Regie.BelletraFormatEnabled = False
-        Me.txtSkontoZiel_Regie.BelletraFormatString = "#,##0.00"
-        Me.txtSkontoZiel_Regie.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txtSkontoZiel_Regie.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtSkontoZiel_Regie.BelletraOnFocusTextSelected = False
-        Me.txtSkontoZiel_Regie.BelletraProzentAusgabeAktivieren = False
-        Me.txtSkontoZiel_Regie.BelletraProzentText = "0,00000"
-        Me.txtSkontoZiel_Regie.BelletraSetDefaultValue = True
-        Me.txtSkontoZiel_Regie.BelletraWinContextMenuEnabled = True
+        Me.txtSkontoZiel_Regie.EvrovanDataBoundProzentBox = False
+        Me.txtSkontoZiel_Regie.EvrovanFormatEnabled = False
+        Me.txtSkontoZiel_Regie.EvrovanFormatString = "#,##0.00"
+        Me.txtSkontoZiel_Regie.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtSkontoZiel_Regie.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtSkontoZiel_Regie.EvrovanOnFocusTextSelected = False
+        Me.txtSkontoZiel_Regie.EvrovanProzentAusgabeAktivieren = False
+        Me.txtSkontoZiel_Regie.EvrovanProzentText = "0,00000"
+        Me.txtSkontoZiel_Regie.EvrovanSetDefaultValue = True
+        Me.txtSkontoZiel_Regie.EvrovanWinContextMenuEnabled = True
         '
         'txtZahlungsZiel_Regie
         '
@@ -625,16 +625,16 @@ Partial Class AdrDetailsKonto
         Me.txtZahlungsZiel_Regie.Name = "txtZahlungsZiel_Regie"
         Me.txtZahlungsZiel_Regie.Size = New System.Drawing.Size(79, 20)
         Me.txtZahlungsZiel_Regie.TabIndex = 0
-        Me.txtZahlungsZiel_Regie.BelletraDataBoundProzentBox = False
-        Me.txtZahlungsZiel_Regie.BelletraFormatEnabled = False
-        Me.txtZahlungsZiel_Regie.BelletraFormatString = "#,##0.00"
-        Me.txtZahlungsZiel_Regie.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txtZahlungsZiel_Regie.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtZahlungsZiel_Regie.BelletraOnFocusTextSelected = False
-        Me.txtZahlungsZiel_Regie.BelletraProzentAusgabeAktivieren = False
-        Me.txtZahlungsZiel_Regie.BelletraProzentText = "0,00000"
-        Me.txtZahlungsZiel_Regie.BelletraSetDefaultValue = True
-        Me.txtZahlungsZiel_Regie.BelletraWinContextMenuEnabled = True
+        Me.txtZahlungsZiel_Regie.EvrovanDataBoundProzentBox = False
+        Me.txtZahlungsZiel_Regie.EvrovanFormatEnabled = False
+        Me.txtZahlungsZiel_Regie.EvrovanFormatString = "#,##0.00"
+        Me.txtZahlungsZiel_Regie.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtZahlungsZiel_Regie.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtZahlungsZiel_Regie.EvrovanOnFocusTextSelected = False
+        Me.txtZahlungsZiel_Regie.EvrovanProzentAusgabeAktivieren = False
+        Me.txtZahlungsZiel_Regie.EvrovanProzentText = "0,00000"
+        Me.txtZahlungsZiel_Regie.EvrovanSetDefaultValue = True
+        Me.txtZahlungsZiel_Regie.EvrovanWinContextMenuEnabled = True
         '
         'Label4
         '
@@ -670,16 +670,16 @@ Partial Class AdrDetailsKonto
         Me.txtSkontoSatz_Regie_Binding.Size = New System.Drawing.Size(79, 20)
         Me.txtSkontoSatz_Regie_Binding.TabIndex = 50
         Me.txtSkontoSatz_Regie_Binding.Text = "0,00"
-        Me.txtSkontoSatz_Regie_Binding.BelletraDataBoundProzentBox = False
-        Me.txtSkontoSatz_Regie_Binding.BelletraFormatEnabled = False
-        Me.txtSkontoSatz_Regie_Binding.BelletraFormatString = "#,##0.00"
-        Me.txtSkontoSatz_Regie_Binding.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txtSkontoSatz_Regie_Binding.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtSkontoSatz_Regie_Binding.BelletraOnFocusTextSelected = False
-        Me.txtSkontoSatz_Regie_Binding.BelletraProzentAusgabeAktivieren = False
-        Me.txtSkontoSatz_Regie_Binding.BelletraProzentText = "0,00000"
-        Me.txtSkontoSatz_Regie_Binding.BelletraSetDefaultValue = True
-        Me.txtSkontoSatz_Regie_Binding.BelletraWinContextMenuEnabled = False
+        Me.txtSkontoSatz_Regie_Binding.EvrovanDataBoundProzentBox = False
+        Me.txtSkontoSatz_Regie_Binding.EvrovanFormatEnabled = False
+        Me.txtSkontoSatz_Regie_Binding.EvrovanFormatString = "#,##0.00"
+        Me.txtSkontoSatz_Regie_Binding.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtSkontoSatz_Regie_Binding.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtSkontoSatz_Regie_Binding.EvrovanOnFocusTextSelected = False
+        Me.txtSkontoSatz_Regie_Binding.EvrovanProzentAusgabeAktivieren = False
+        Me.txtSkontoSatz_Regie_Binding.EvrovanProzentText = "0,00000"
+        Me.txtSkontoSatz_Regie_Binding.EvrovanSetDefaultValue = True
+        Me.txtSkontoSatz_Regie_Binding.EvrovanWinContextMenuEnabled = False
         '
         'txtRegieRabatt_Binding
         '
@@ -688,16 +688,16 @@ Partial Class AdrDetailsKonto
         Me.txtRegieRabatt_Binding.Size = New System.Drawing.Size(79, 20)
         Me.txtRegieRabatt_Binding.TabIndex = 49
         Me.txtRegieRabatt_Binding.Text = "0,00"
-        Me.txtRegieRabatt_Binding.BelletraDataBoundProzentBox = False
-        Me.txtRegieRabatt_Binding.BelletraFormatEnabled = False
-        Me.txtRegieRabatt_Binding.BelletraFormatString = "#,##0.00"
-        Me.txtRegieRabatt_Binding.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txtRegieRabatt_Binding.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtRegieRabatt_Binding.BelletraOnFocusTextSelected = False
-        Me.txtRegieRabatt_Binding.BelletraProzentAusgabeAktivieren = False
-        Me.txtRegieRabatt_Binding.BelletraProzentText = "0,00000"
-        Me.txtRegieRabatt_Binding.BelletraSetDefaultValue = True
-        Me.txtRegieRabatt_Binding.BelletraWinContextMenuEnabled = False
+        Me.txtRegieRabatt_Binding.EvrovanDataBoundProzentBox = False
+        Me.txtRegieRabatt_Binding.EvrovanFormatEnabled = False
+        Me.txtRegieRabatt_Binding.EvrovanFormatString = "#,##0.00"
+        Me.txtRegieRabatt_Binding.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtRegieRabatt_Binding.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtRegieRabatt_Binding.EvrovanOnFocusTextSelected = False
+        Me.txtRegieRabatt_Binding.EvrovanProzentAusgabeAktivieren = False
+        Me.txtRegieRabatt_Binding.EvrovanProzentText = "0,00000"
+        Me.txtRegieRabatt_Binding.EvrovanSetDefaultValue = True
+        Me.txtRegieRabatt_Binding.EvrovanWinContextMenuEnabled = False
         '
         'GroupBox2
         '
@@ -773,16 +773,16 @@ Partial Class AdrDetailsKonto
         Me.txt_EndpointID.Size = New System.Drawing.Size(242, 20)
         Me.txt_EndpointID.TabIndex = 79
         Me.ToolTip1.SetToolTip(Me.txt_EndpointID, "Dieses Feld ist ein MUSS Feld für das Peppol-Rechnungsverfahren")
-        Me.txt_EndpointID.BelletraDataBoundProzentBox = False
-        Me.txt_EndpointID.BelletraFormatEnabled = False
-        Me.txt_EndpointID.BelletraFormatString = "#,##0.00"
-        Me.txt_EndpointID.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txt_EndpointID.BelletraOnFocusCursorOnTextEnd = False
-        Me.txt_EndpointID.BelletraOnFocusTextSelected = False
-        Me.txt_EndpointID.BelletraProzentAusgabeAktivieren = False
-        Me.txt_EndpointID.BelletraProzentText = "0,00000"
-        Me.txt_EndpointID.BelletraSetDefaultValue = True
-        Me.txt_EndpointID.BelletraWinContextMenuEnabled = True
+        Me.txt_EndpointID.EvrovanDataBoundProzentBox = False
+        Me.txt_EndpointID.EvrovanFormatEnabled = False
+        Me.txt_EndpointID.EvrovanFormatString = "#,##0.00"
+        Me.txt_EndpointID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txt_EndpointID.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txt_EndpointID.EvrovanOnFocusTextSelected = False
+        Me.txt_EndpointID.EvrovanProzentAusgabeAktivieren = False
+        Me.txt_EndpointID.EvrovanProzentText = "0,00000"
+        Me.txt_EndpointID.EvrovanSetDefaultValue = True
+        Me.txt_EndpointID.EvrovanWinContextMenuEnabled = True
         '
         'Label26
         '
@@ -812,16 +812,16 @@ Partial Class AdrDetailsKonto
         Me.txtGegenkonto_Voll.TabIndex = 75
         Me.ToolTip1.SetToolTip(Me.txtGegenkonto_Voll, "Abweichendes Erlöskonto. Ist hier kein Konto eingetragen, wird das Erlöskonto aus " &
         "den Vorgaben verwendet.")
-        Me.txtGegenkonto_Voll.BelletraDataBoundProzentBox = False
-        Me.txtGegenkonto_Voll.BelletraFormatEnabled = False
-        Me.txtGegenkonto_Voll.BelletraFormatString = "#,##0.00"
-        Me.txtGegenkonto_Voll.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txtGegenkonto_Voll.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtGegenkonto_Voll.BelletraOnFocusTextSelected = False
-        Me.txtGegenkonto_Voll.BelletraProzentAusgabeAktivieren = False
-        Me.txtGegenkonto_Voll.BelletraProzentText = "0,00000"
-        Me.txtGegenkonto_Voll.BelletraSetDefaultValue = True
-        Me.txtGegenkonto_Voll.BelletraWinContextMenuEnabled = True
+        Me.txtGegenkonto_Voll.EvrovanDataBoundProzentBox = False
+        Me.txtGegenkonto_Voll.EvrovanFormatEnabled = False
+        Me.txtGegenkonto_Voll.EvrovanFormatString = "#,##0.00"
+        Me.txtGegenkonto_Voll.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtGegenkonto_Voll.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtGegenkonto_Voll.EvrovanOnFocusTextSelected = False
+        Me.txtGegenkonto_Voll.EvrovanProzentAusgabeAktivieren = False
+        Me.txtGegenkonto_Voll.EvrovanProzentText = "0,00000"
+        Me.txtGegenkonto_Voll.EvrovanSetDefaultValue = True
+        Me.txtGegenkonto_Voll.EvrovanWinContextMenuEnabled = True
         '
         'lblGegenKto_Voll
         '
@@ -841,16 +841,16 @@ Partial Class AdrDetailsKonto
         Me.txtGegenkonto_Halb.TabIndex = 73
         Me.ToolTip1.SetToolTip(Me.txtGegenkonto_Halb, "Abweichendes Erlöskonto. Ist hier kein Konto eingetragen, wird das Erlöskonto aus " &
         "den Vorgaben verwendet.")
-        Me.txtGegenkonto_Halb.BelletraDataBoundProzentBox = False
-        Me.txtGegenkonto_Halb.BelletraFormatEnabled = False
-        Me.txtGegenkonto_Halb.BelletraFormatString = "#,##0.00"
-        Me.txtGegenkonto_Halb.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txtGegenkonto_Halb.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtGegenkonto_Halb.BelletraOnFocusTextSelected = False
-        Me.txtGegenkonto_Halb.BelletraProzentAusgabeAktivieren = False
-        Me.txtGegenkonto_Halb.BelletraProzentText = "0,00000"
-        Me.txtGegenkonto_Halb.BelletraSetDefaultValue = True
-        Me.txtGegenkonto_Halb.BelletraWinContextMenuEnabled = True
+        Me.txtGegenkonto_Halb.EvrovanDataBoundProzentBox = False
+        Me.txtGegenkonto_Halb.EvrovanFormatEnabled = False
+        Me.txtGegenkonto_Halb.EvrovanFormatString = "#,##0.00"
+        Me.txtGegenkonto_Halb.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtGegenkonto_Halb.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtGegenkonto_Halb.EvrovanOnFocusTextSelected = False
+        Me.txtGegenkonto_Halb.EvrovanProzentAusgabeAktivieren = False
+        Me.txtGegenkonto_Halb.EvrovanProzentText = "0,00000"
+        Me.txtGegenkonto_Halb.EvrovanSetDefaultValue = True
+        Me.txtGegenkonto_Halb.EvrovanWinContextMenuEnabled = True
         '
         'lblGegenKto_Halb
         '
@@ -870,16 +870,16 @@ Partial Class AdrDetailsKonto
         Me.txtGegenkonto_Ohne.TabIndex = 71
         Me.ToolTip1.SetToolTip(Me.txtGegenkonto_Ohne, "Abweichendes Erlöskonto. Ist hier kein Konto eingetragen, wird das Erlöskonto aus " &
         "den Vorgaben verwendet.")
-        Me.txtGegenkonto_Ohne.BelletraDataBoundProzentBox = False
-        Me.txtGegenkonto_Ohne.BelletraFormatEnabled = False
-        Me.txtGegenkonto_Ohne.BelletraFormatString = "#,##0.00"
-        Me.txtGegenkonto_Ohne.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txtGegenkonto_Ohne.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtGegenkonto_Ohne.BelletraOnFocusTextSelected = False
-        Me.txtGegenkonto_Ohne.BelletraProzentAusgabeAktivieren = False
-        Me.txtGegenkonto_Ohne.BelletraProzentText = "0,00000"
-        Me.txtGegenkonto_Ohne.BelletraSetDefaultValue = True
-        Me.txtGegenkonto_Ohne.BelletraWinContextMenuEnabled = True
+        Me.txtGegenkonto_Ohne.EvrovanDataBoundProzentBox = False
+        Me.txtGegenkonto_Ohne.EvrovanFormatEnabled = False
+        Me.txtGegenkonto_Ohne.EvrovanFormatString = "#,##0.00"
+        Me.txtGegenkonto_Ohne.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtGegenkonto_Ohne.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtGegenkonto_Ohne.EvrovanOnFocusTextSelected = False
+        Me.txtGegenkonto_Ohne.EvrovanProzentAusgabeAktivieren = False
+        Me.txtGegenkonto_Ohne.EvrovanProzentText = "0,00000"
+        Me.txtGegenkonto_Ohne.EvrovanSetDefaultValue = True
+        Me.txtGegenkonto_Ohne.EvrovanWinContextMenuEnabled = True
         '
         'Label25
         '
@@ -944,9 +944,9 @@ Partial Class AdrDetailsKonto
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Small
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'btnPrev
         '
@@ -970,9 +970,9 @@ Partial Class AdrDetailsKonto
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Small
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'txt_Kennung
         '
@@ -980,16 +980,16 @@ Partial Class AdrDetailsKonto
         Me.txt_Kennung.Name = "txt_Kennung"
         Me.txt_Kennung.Size = New System.Drawing.Size(242, 20)
         Me.txt_Kennung.TabIndex = 67
-        Me.txt_Kennung.BelletraDataBoundProzentBox = False
-        Me.txt_Kennung.BelletraFormatEnabled = False
-        Me.txt_Kennung.BelletraFormatString = "#,##0.00"
-        Me.txt_Kennung.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txt_Kennung.BelletraOnFocusCursorOnTextEnd = False
-        Me.txt_Kennung.BelletraOnFocusTextSelected = False
-        Me.txt_Kennung.BelletraProzentAusgabeAktivieren = False
-        Me.txt_Kennung.BelletraProzentText = "0,00000"
-        Me.txt_Kennung.BelletraSetDefaultValue = True
-        Me.txt_Kennung.BelletraWinContextMenuEnabled = True
+        Me.txt_Kennung.EvrovanDataBoundProzentBox = False
+        Me.txt_Kennung.EvrovanFormatEnabled = False
+        Me.txt_Kennung.EvrovanFormatString = "#,##0.00"
+        Me.txt_Kennung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txt_Kennung.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txt_Kennung.EvrovanOnFocusTextSelected = False
+        Me.txt_Kennung.EvrovanProzentAusgabeAktivieren = False
+        Me.txt_Kennung.EvrovanProzentText = "0,00000"
+        Me.txt_Kennung.EvrovanSetDefaultValue = True
+        Me.txt_Kennung.EvrovanWinContextMenuEnabled = True
         '
         'Label23
         '
@@ -1027,16 +1027,16 @@ Partial Class AdrDetailsKonto
         Me.txt_LeitwegID.Name = "txt_LeitwegID"
         Me.txt_LeitwegID.Size = New System.Drawing.Size(242, 20)
         Me.txt_LeitwegID.TabIndex = 63
-        Me.txt_LeitwegID.BelletraDataBoundProzentBox = False
-        Me.txt_LeitwegID.BelletraFormatEnabled = False
-        Me.txt_LeitwegID.BelletraFormatString = "#,##0.00"
-        Me.txt_LeitwegID.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txt_LeitwegID.BelletraOnFocusCursorOnTextEnd = False
-        Me.txt_LeitwegID.BelletraOnFocusTextSelected = False
-        Me.txt_LeitwegID.BelletraProzentAusgabeAktivieren = False
-        Me.txt_LeitwegID.BelletraProzentText = "0,00000"
-        Me.txt_LeitwegID.BelletraSetDefaultValue = True
-        Me.txt_LeitwegID.BelletraWinContextMenuEnabled = True
+        Me.txt_LeitwegID.EvrovanDataBoundProzentBox = False
+        Me.txt_LeitwegID.EvrovanFormatEnabled = False
+        Me.txt_LeitwegID.EvrovanFormatString = "#,##0.00"
+        Me.txt_LeitwegID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txt_LeitwegID.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txt_LeitwegID.EvrovanOnFocusTextSelected = False
+        Me.txt_LeitwegID.EvrovanProzentAusgabeAktivieren = False
+        Me.txt_LeitwegID.EvrovanProzentText = "0,00000"
+        Me.txt_LeitwegID.EvrovanSetDefaultValue = True
+        Me.txt_LeitwegID.EvrovanWinContextMenuEnabled = True
         '
         'Label21
         '
@@ -1146,16 +1146,16 @@ Partial Class AdrDetailsKonto
         Me.txtLieferscheinKopien.Name = "txtLieferscheinKopien"
         Me.txtLieferscheinKopien.Size = New System.Drawing.Size(48, 20)
         Me.txtLieferscheinKopien.TabIndex = 51
-        Me.txtLieferscheinKopien.BelletraDataBoundProzentBox = False
-        Me.txtLieferscheinKopien.BelletraFormatEnabled = False
-        Me.txtLieferscheinKopien.BelletraFormatString = "#,##0.00"
-        Me.txtLieferscheinKopien.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txtLieferscheinKopien.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtLieferscheinKopien.BelletraOnFocusTextSelected = False
-        Me.txtLieferscheinKopien.BelletraProzentAusgabeAktivieren = False
-        Me.txtLieferscheinKopien.BelletraProzentText = "0,00000"
-        Me.txtLieferscheinKopien.BelletraSetDefaultValue = True
-        Me.txtLieferscheinKopien.BelletraWinContextMenuEnabled = True
+        Me.txtLieferscheinKopien.EvrovanDataBoundProzentBox = False
+        Me.txtLieferscheinKopien.EvrovanFormatEnabled = False
+        Me.txtLieferscheinKopien.EvrovanFormatString = "#,##0.00"
+        Me.txtLieferscheinKopien.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtLieferscheinKopien.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtLieferscheinKopien.EvrovanOnFocusTextSelected = False
+        Me.txtLieferscheinKopien.EvrovanProzentAusgabeAktivieren = False
+        Me.txtLieferscheinKopien.EvrovanProzentText = "0,00000"
+        Me.txtLieferscheinKopien.EvrovanSetDefaultValue = True
+        Me.txtLieferscheinKopien.EvrovanWinContextMenuEnabled = True
         '
         'Label18
         '
@@ -1198,9 +1198,9 @@ Partial Class AdrDetailsKonto
         Me.cmd_getFibuKontoNr.Belletra_BorderRadius = 0
         Me.cmd_getFibuKontoNr.Belletra_BorderSize = 1
         Me.cmd_getFibuKontoNr.Belletra_UseCustomFlatDesign = False
-        Me.cmd_getFibuKontoNr.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Small
-        Me.cmd_getFibuKontoNr.BelletraClickOnEnter = False
-        Me.cmd_getFibuKontoNr.BelletraImageKey = "plus"
+        Me.cmd_getFibuKontoNr.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.cmd_getFibuKontoNr.EvrovanClickOnEnter = False
+        Me.cmd_getFibuKontoNr.EvrovanImageKey = "plus"
         '
         'cmd_AmpelBearbeiten
         '
@@ -1223,9 +1223,9 @@ Partial Class AdrDetailsKonto
         Me.cmd_AmpelBearbeiten.Belletra_BorderRadius = 0
         Me.cmd_AmpelBearbeiten.Belletra_BorderSize = 1
         Me.cmd_AmpelBearbeiten.Belletra_UseCustomFlatDesign = False
-        Me.cmd_AmpelBearbeiten.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Small
-        Me.cmd_AmpelBearbeiten.BelletraClickOnEnter = False
-        Me.cmd_AmpelBearbeiten.BelletraImageKey = "Bearbeiten"
+        Me.cmd_AmpelBearbeiten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.cmd_AmpelBearbeiten.EvrovanClickOnEnter = False
+        Me.cmd_AmpelBearbeiten.EvrovanImageKey = "Bearbeiten"
         '
         'Label15
         '
@@ -1270,9 +1270,9 @@ Partial Class AdrDetailsKonto
         Me.btnGutschriftErzeugen.Belletra_BorderRadius = 0
         Me.btnGutschriftErzeugen.Belletra_BorderSize = 1
         Me.btnGutschriftErzeugen.Belletra_UseCustomFlatDesign = False
-        Me.btnGutschriftErzeugen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Small
-        Me.btnGutschriftErzeugen.BelletraClickOnEnter = False
-        Me.btnGutschriftErzeugen.BelletraImageKey = Nothing
+        Me.btnGutschriftErzeugen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnGutschriftErzeugen.EvrovanClickOnEnter = False
+        Me.btnGutschriftErzeugen.EvrovanImageKey = Nothing
         '
         'txtAktuellesGuthaben
         '
@@ -1280,16 +1280,16 @@ Partial Class AdrDetailsKonto
         Me.txtAktuellesGuthaben.Name = "txtAktuellesGuthaben"
         Me.txtAktuellesGuthaben.Size = New System.Drawing.Size(124, 20)
         Me.txtAktuellesGuthaben.TabIndex = 4
-        Me.txtAktuellesGuthaben.BelletraDataBoundProzentBox = False
-        Me.txtAktuellesGuthaben.BelletraFormatEnabled = False
-        Me.txtAktuellesGuthaben.BelletraFormatString = "#,##0.00"
-        Me.txtAktuellesGuthaben.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txtAktuellesGuthaben.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtAktuellesGuthaben.BelletraOnFocusTextSelected = False
-        Me.txtAktuellesGuthaben.BelletraProzentAusgabeAktivieren = False
-        Me.txtAktuellesGuthaben.BelletraProzentText = "0,00000"
-        Me.txtAktuellesGuthaben.BelletraSetDefaultValue = True
-        Me.txtAktuellesGuthaben.BelletraWinContextMenuEnabled = True
+        Me.txtAktuellesGuthaben.EvrovanDataBoundProzentBox = False
+        Me.txtAktuellesGuthaben.EvrovanFormatEnabled = False
+        Me.txtAktuellesGuthaben.EvrovanFormatString = "#,##0.00"
+        Me.txtAktuellesGuthaben.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtAktuellesGuthaben.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtAktuellesGuthaben.EvrovanOnFocusTextSelected = False
+        Me.txtAktuellesGuthaben.EvrovanProzentAusgabeAktivieren = False
+        Me.txtAktuellesGuthaben.EvrovanProzentText = "0,00000"
+        Me.txtAktuellesGuthaben.EvrovanSetDefaultValue = True
+        Me.txtAktuellesGuthaben.EvrovanWinContextMenuEnabled = True
         '
         'Label14
         '
@@ -1306,16 +1306,16 @@ Partial Class AdrDetailsKonto
         Me.txtJahresGuthaben.Name = "txtJahresGuthaben"
         Me.txtJahresGuthaben.Size = New System.Drawing.Size(124, 20)
         Me.txtJahresGuthaben.TabIndex = 2
-        Me.txtJahresGuthaben.BelletraDataBoundProzentBox = False
-        Me.txtJahresGuthaben.BelletraFormatEnabled = False
-        Me.txtJahresGuthaben.BelletraFormatString = "#,##0.00"
-        Me.txtJahresGuthaben.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txtJahresGuthaben.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtJahresGuthaben.BelletraOnFocusTextSelected = False
-        Me.txtJahresGuthaben.BelletraProzentAusgabeAktivieren = False
-        Me.txtJahresGuthaben.BelletraProzentText = "0,00000"
-        Me.txtJahresGuthaben.BelletraSetDefaultValue = True
-        Me.txtJahresGuthaben.BelletraWinContextMenuEnabled = True
+        Me.txtJahresGuthaben.EvrovanDataBoundProzentBox = False
+        Me.txtJahresGuthaben.EvrovanFormatEnabled = False
+        Me.txtJahresGuthaben.EvrovanFormatString = "#,##0.00"
+        Me.txtJahresGuthaben.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtJahresGuthaben.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtJahresGuthaben.EvrovanOnFocusTextSelected = False
+        Me.txtJahresGuthaben.EvrovanProzentAusgabeAktivieren = False
+        Me.txtJahresGuthaben.EvrovanProzentText = "0,00000"
+        Me.txtJahresGuthaben.EvrovanSetDefaultValue = True
+        Me.txtJahresGuthaben.EvrovanWinContextMenuEnabled = True
         '
         'Label13
         '
@@ -1392,16 +1392,16 @@ Partial Class AdrDetailsKonto
         Me.txtUmsatzSteuerID.Name = "txtUmsatzSteuerID"
         Me.txtUmsatzSteuerID.Size = New System.Drawing.Size(214, 20)
         Me.txtUmsatzSteuerID.TabIndex = 5
-        Me.txtUmsatzSteuerID.BelletraDataBoundProzentBox = False
-        Me.txtUmsatzSteuerID.BelletraFormatEnabled = False
-        Me.txtUmsatzSteuerID.BelletraFormatString = "#,##0.00"
-        Me.txtUmsatzSteuerID.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txtUmsatzSteuerID.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtUmsatzSteuerID.BelletraOnFocusTextSelected = False
-        Me.txtUmsatzSteuerID.BelletraProzentAusgabeAktivieren = False
-        Me.txtUmsatzSteuerID.BelletraProzentText = "0,00000"
-        Me.txtUmsatzSteuerID.BelletraSetDefaultValue = True
-        Me.txtUmsatzSteuerID.BelletraWinContextMenuEnabled = True
+        Me.txtUmsatzSteuerID.EvrovanDataBoundProzentBox = False
+        Me.txtUmsatzSteuerID.EvrovanFormatEnabled = False
+        Me.txtUmsatzSteuerID.EvrovanFormatString = "#,##0.00"
+        Me.txtUmsatzSteuerID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtUmsatzSteuerID.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtUmsatzSteuerID.EvrovanOnFocusTextSelected = False
+        Me.txtUmsatzSteuerID.EvrovanProzentAusgabeAktivieren = False
+        Me.txtUmsatzSteuerID.EvrovanProzentText = "0,00000"
+        Me.txtUmsatzSteuerID.EvrovanSetDefaultValue = True
+        Me.txtUmsatzSteuerID.EvrovanWinContextMenuEnabled = True
         '
         'Label11
         '
@@ -1419,16 +1419,16 @@ Partial Class AdrDetailsKonto
         Me.txtRechnungsKopien.Size = New System.Drawing.Size(47, 20)
         Me.txtRechnungsKopien.TabIndex = 6
         Me.ToolTip1.SetToolTip(Me.txtRechnungsKopien, "Geben Sie hier die Anzahl der benötigten Rechnungskopien ein.")
-        Me.txtRechnungsKopien.BelletraDataBoundProzentBox = False
-        Me.txtRechnungsKopien.BelletraFormatEnabled = False
-        Me.txtRechnungsKopien.BelletraFormatString = "#,##0.00"
-        Me.txtRechnungsKopien.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txtRechnungsKopien.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtRechnungsKopien.BelletraOnFocusTextSelected = False
-        Me.txtRechnungsKopien.BelletraProzentAusgabeAktivieren = False
-        Me.txtRechnungsKopien.BelletraProzentText = "0,00000"
-        Me.txtRechnungsKopien.BelletraSetDefaultValue = True
-        Me.txtRechnungsKopien.BelletraWinContextMenuEnabled = True
+        Me.txtRechnungsKopien.EvrovanDataBoundProzentBox = False
+        Me.txtRechnungsKopien.EvrovanFormatEnabled = False
+        Me.txtRechnungsKopien.EvrovanFormatString = "#,##0.00"
+        Me.txtRechnungsKopien.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtRechnungsKopien.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtRechnungsKopien.EvrovanOnFocusTextSelected = False
+        Me.txtRechnungsKopien.EvrovanProzentAusgabeAktivieren = False
+        Me.txtRechnungsKopien.EvrovanProzentText = "0,00000"
+        Me.txtRechnungsKopien.EvrovanSetDefaultValue = True
+        Me.txtRechnungsKopien.EvrovanWinContextMenuEnabled = True
         '
         'Label17
         '
@@ -1455,16 +1455,16 @@ Partial Class AdrDetailsKonto
         Me.txtFiBuKonto.Name = "txtFiBuKonto"
         Me.txtFiBuKonto.Size = New System.Drawing.Size(124, 20)
         Me.txtFiBuKonto.TabIndex = 0
-        Me.txtFiBuKonto.BelletraDataBoundProzentBox = False
-        Me.txtFiBuKonto.BelletraFormatEnabled = False
-        Me.txtFiBuKonto.BelletraFormatString = "#,##0.00"
-        Me.txtFiBuKonto.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimale
-        Me.txtFiBuKonto.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtFiBuKonto.BelletraOnFocusTextSelected = False
-        Me.txtFiBuKonto.BelletraProzentAusgabeAktivieren = False
-        Me.txtFiBuKonto.BelletraProzentText = "0,00000"
-        Me.txtFiBuKonto.BelletraSetDefaultValue = True
-        Me.txtFiBuKonto.BelletraWinContextMenuEnabled = True
+        Me.txtFiBuKonto.EvrovanDataBoundProzentBox = False
+        Me.txtFiBuKonto.EvrovanFormatEnabled = False
+        Me.txtFiBuKonto.EvrovanFormatString = "#,##0.00"
+        Me.txtFiBuKonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtFiBuKonto.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtFiBuKonto.EvrovanOnFocusTextSelected = False
+        Me.txtFiBuKonto.EvrovanProzentAusgabeAktivieren = False
+        Me.txtFiBuKonto.EvrovanProzentText = "0,00000"
+        Me.txtFiBuKonto.EvrovanSetDefaultValue = True
+        Me.txtFiBuKonto.EvrovanWinContextMenuEnabled = True
         '
         'Label12
         '
@@ -1499,9 +1499,9 @@ Partial Class AdrDetailsKonto
         Me.Margin = New System.Windows.Forms.Padding(6, 8, 6, 8)
         Me.Name = "AdrDetailsKonto"
         Me.Text = " "
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = -204
-        Me.BelletraFormTabWithEnterEnabled = True
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = -204
+        Me.EvrovanFormTabWithEnterEnabled = True
         Me.grpKontoverbindung.ResumeLayout(False)
         Me.grpKontoverbindung.PerformLayout()
         Me.grpZahlungsbedingungen.ResumeLayout(False)

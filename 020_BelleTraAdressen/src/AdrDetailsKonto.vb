@@ -1,7 +1,7 @@
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis
 Imports BelleTra.Allgemein
-Imports BelleTra.Basis.Forms
+Imports Quatero.Basis.Forms
 Imports BelleTra.Basis.Forms.Tools
 Imports BelleTra.Basis.StringConstants
 Imports BelleTra.Basis.Datenbank.Tools
@@ -10,11 +10,11 @@ Imports BelleTra.Adressen.Allgemein
 Imports belleTra
 Imports BelleTra.Basis.Forms.Steuerelemente
 Imports belleTra.Adressen.Access
-Imports BelleTra.Basis.Controls.BelletraMaskedTextBox.TextMaskFormat
-Imports BelleTra.Basis.Controls
+Imports Quatero.Controls.EvrovanMaskedTextBox.TextMaskFormat
+Imports Quatero.Controls
 Imports BelleTra.Basis.Forms.Experts.Base
 Imports BelleTra.Basis.Forms.Experts
-Imports BelleTra.Basis.Forms.BelletraForm
+Imports Quatero.Basis.Forms.EvrovanForm
 Imports BelleTra.Basis.Constants
 Imports BelleTra.Faktura.Access
 Imports BelleTra.Export.FontAwesome
@@ -25,16 +25,16 @@ Imports Belletra.Basis.Tools
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class AdrDetailsKonto
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
     Implements IAdrDetailForm
 
     'Erforderlich vom Windows Form-Designer
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents txtSkontoSatz_Regie_Binding As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtRegieRabatt_Binding As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtSkontoSatz_Regie_Binding As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtRegieRabatt_Binding As Quatero.Controls.EvrovanTextBox
     Friend WithEvents chkRgVierNachkommastellen As System.Windows.Forms.CheckBox
-    Friend WithEvents txtLieferscheinKopien As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtLieferscheinKopien As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label18 As System.Windows.Forms.Label
     Friend WithEvents chkFirmenkunde As System.Windows.Forms.CheckBox
     Friend WithEvents lblFakturaTyp As System.Windows.Forms.Label
@@ -43,29 +43,29 @@ Partial Public Class AdrDetailsKonto
     Friend WithEvents chkStaffelrabattAktiv As System.Windows.Forms.CheckBox
     Friend WithEvents chkBeiRechnungImmerPdfErstellen As System.Windows.Forms.CheckBox
     Friend WithEvents Label20 As System.Windows.Forms.Label
-    Friend WithEvents cmbPreisgruppenTyp As Belletra.Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbPreisgruppenTyp As Quatero.Controls.EvrovanComboBox
     Friend WithEvents Label19 As System.Windows.Forms.Label
-    Friend WithEvents cmbPreisgruppe As Belletra.Basis.Controls.BelletraComboBox
-    Friend WithEvents EditGlobaleStaffelrabatte As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents cmbPreisgruppe As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents EditGlobaleStaffelrabatte As Quatero.Controls.EvrovanButton
     Friend WithEvents lblLieferantPreisbasis As System.Windows.Forms.Label
-    Friend WithEvents cmbLieferantPreisBasis As Belletra.Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbLieferantPreisBasis As Quatero.Controls.EvrovanComboBox
     Friend WithEvents Label21 As System.Windows.Forms.Label
-    Friend WithEvents txt_LeitwegID As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txt_LeitwegID As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label22 As System.Windows.Forms.Label
-    Friend WithEvents cmbBonArt As Belletra.Basis.Controls.BelletraComboBox
-    Friend WithEvents txt_Kennung As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents cmbBonArt As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents txt_Kennung As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label23 As System.Windows.Forms.Label
     Friend WithEvents check_ImmerXRechnung As System.Windows.Forms.CheckBox
     Friend WithEvents cmb_XrechnungVariante As System.Windows.Forms.ComboBox
     Friend WithEvents Label24 As System.Windows.Forms.Label
-    Friend WithEvents txtGegenkonto_Voll As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtGegenkonto_Voll As Quatero.Controls.EvrovanTextBox
     Friend WithEvents lblGegenKto_Voll As System.Windows.Forms.Label
-    Friend WithEvents txtGegenkonto_Halb As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtGegenkonto_Halb As Quatero.Controls.EvrovanTextBox
     Friend WithEvents lblGegenKto_Halb As System.Windows.Forms.Label
-    Friend WithEvents txtGegenkonto_Ohne As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtGegenkonto_Ohne As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label25 As System.Windows.Forms.Label
     Friend WithEvents check_RechnungenAnHauptadressNummer As System.Windows.Forms.CheckBox
-    Friend WithEvents txt_EndpointID As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txt_EndpointID As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label26 As System.Windows.Forms.Label
 
 

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrDetailsKundenkartenPunkteEinloesen
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -22,22 +22,22 @@ Partial Class AdrDetailsKundenkartenPunkteEinloesen
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrDetailsKundenkartenPunkteEinloesen))
         Me.grpKundenkartenPunkt = New System.Windows.Forms.GroupBox()
-        Me.txtKartenNr = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtKartenNr = New Quatero.Controls.EvrovanTextBox()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.txtPunktestand = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtPunktestand = New Quatero.Controls.EvrovanTextBox()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.txtSuchName = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtSuchName = New Quatero.Controls.EvrovanTextBox()
         Me.lblName1 = New System.Windows.Forms.Label()
-        Me.txtNummer = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtNummer = New Quatero.Controls.EvrovanTextBox()
         Me.lblNummer = New System.Windows.Forms.Label()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.bsKundenkartenPunkte = New System.Windows.Forms.BindingSource(Me.components)
         Me.btnEnabledStatus = New System.Windows.Forms.Button()
-        Me.txtBemerkung = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtBemerkung = New Quatero.Controls.EvrovanTextBox()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.txtPunkteBuchen = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtPunkteBuchen = New Quatero.Controls.EvrovanTextBox()
         Me.grpBuchung = New System.Windows.Forms.GroupBox()
-        Me.cmd_PunkteBuchen = New Belletra.Basis.Controls.BelletraButton()
+        Me.cmd_PunkteBuchen = New Quatero.Controls.EvrovanButton()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.grpKundenkartenPunkt.SuspendLayout()
         CType(Me.bsKundenkartenPunkte, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -72,16 +72,16 @@ Partial Class AdrDetailsKundenkartenPunkteEinloesen
         Me.txtKartenNr.ReadOnly = True
         Me.txtKartenNr.Size = New System.Drawing.Size(88, 22)
         Me.txtKartenNr.TabIndex = 44
-        Me.txtKartenNr.BelletraDataBoundProzentBox = False
-        Me.txtKartenNr.BelletraFormatEnabled = False
-        Me.txtKartenNr.BelletraFormatString = "#,##0.00"
-        Me.txtKartenNr.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Zahl
-        Me.txtKartenNr.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtKartenNr.BelletraOnFocusTextSelected = False
-        Me.txtKartenNr.BelletraProzentAusgabeAktivieren = False
-        Me.txtKartenNr.BelletraProzentText = "0,00000"
-        Me.txtKartenNr.BelletraSetDefaultValue = True
-        Me.txtKartenNr.BelletraWinContextMenuEnabled = False
+        Me.txtKartenNr.EvrovanDataBoundProzentBox = False
+        Me.txtKartenNr.EvrovanFormatEnabled = False
+        Me.txtKartenNr.EvrovanFormatString = "#,##0.00"
+        Me.txtKartenNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtKartenNr.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtKartenNr.EvrovanOnFocusTextSelected = False
+        Me.txtKartenNr.EvrovanProzentAusgabeAktivieren = False
+        Me.txtKartenNr.EvrovanProzentText = "0,00000"
+        Me.txtKartenNr.EvrovanSetDefaultValue = True
+        Me.txtKartenNr.EvrovanWinContextMenuEnabled = False
         '
         'Label4
         '
@@ -100,16 +100,16 @@ Partial Class AdrDetailsKundenkartenPunkteEinloesen
         Me.txtPunktestand.ReadOnly = True
         Me.txtPunktestand.Size = New System.Drawing.Size(100, 22)
         Me.txtPunktestand.TabIndex = 42
-        Me.txtPunktestand.BelletraDataBoundProzentBox = False
-        Me.txtPunktestand.BelletraFormatEnabled = False
-        Me.txtPunktestand.BelletraFormatString = "#,##0.00"
-        Me.txtPunktestand.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Zahl
-        Me.txtPunktestand.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtPunktestand.BelletraOnFocusTextSelected = False
-        Me.txtPunktestand.BelletraProzentAusgabeAktivieren = False
-        Me.txtPunktestand.BelletraProzentText = "0,00000"
-        Me.txtPunktestand.BelletraSetDefaultValue = True
-        Me.txtPunktestand.BelletraWinContextMenuEnabled = False
+        Me.txtPunktestand.EvrovanDataBoundProzentBox = False
+        Me.txtPunktestand.EvrovanFormatEnabled = False
+        Me.txtPunktestand.EvrovanFormatString = "#,##0.00"
+        Me.txtPunktestand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtPunktestand.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtPunktestand.EvrovanOnFocusTextSelected = False
+        Me.txtPunktestand.EvrovanProzentAusgabeAktivieren = False
+        Me.txtPunktestand.EvrovanProzentText = "0,00000"
+        Me.txtPunktestand.EvrovanSetDefaultValue = True
+        Me.txtPunktestand.EvrovanWinContextMenuEnabled = False
         '
         'Label1
         '
@@ -131,16 +131,16 @@ Partial Class AdrDetailsKundenkartenPunkteEinloesen
         Me.txtSuchName.ReadOnly = True
         Me.txtSuchName.Size = New System.Drawing.Size(307, 22)
         Me.txtSuchName.TabIndex = 39
-        Me.txtSuchName.BelletraDataBoundProzentBox = False
-        Me.txtSuchName.BelletraFormatEnabled = False
-        Me.txtSuchName.BelletraFormatString = "#,##0.00"
-        Me.txtSuchName.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Zahl
-        Me.txtSuchName.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtSuchName.BelletraOnFocusTextSelected = False
-        Me.txtSuchName.BelletraProzentAusgabeAktivieren = False
-        Me.txtSuchName.BelletraProzentText = "0,00000"
-        Me.txtSuchName.BelletraSetDefaultValue = True
-        Me.txtSuchName.BelletraWinContextMenuEnabled = True
+        Me.txtSuchName.EvrovanDataBoundProzentBox = False
+        Me.txtSuchName.EvrovanFormatEnabled = False
+        Me.txtSuchName.EvrovanFormatString = "#,##0.00"
+        Me.txtSuchName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtSuchName.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtSuchName.EvrovanOnFocusTextSelected = False
+        Me.txtSuchName.EvrovanProzentAusgabeAktivieren = False
+        Me.txtSuchName.EvrovanProzentText = "0,00000"
+        Me.txtSuchName.EvrovanSetDefaultValue = True
+        Me.txtSuchName.EvrovanWinContextMenuEnabled = True
         '
         'lblName1
         '
@@ -159,16 +159,16 @@ Partial Class AdrDetailsKundenkartenPunkteEinloesen
         Me.txtNummer.ReadOnly = True
         Me.txtNummer.Size = New System.Drawing.Size(100, 22)
         Me.txtNummer.TabIndex = 38
-        Me.txtNummer.BelletraDataBoundProzentBox = False
-        Me.txtNummer.BelletraFormatEnabled = False
-        Me.txtNummer.BelletraFormatString = "#,##0.00"
-        Me.txtNummer.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Zahl
-        Me.txtNummer.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtNummer.BelletraOnFocusTextSelected = False
-        Me.txtNummer.BelletraProzentAusgabeAktivieren = False
-        Me.txtNummer.BelletraProzentText = "0,00000"
-        Me.txtNummer.BelletraSetDefaultValue = True
-        Me.txtNummer.BelletraWinContextMenuEnabled = False
+        Me.txtNummer.EvrovanDataBoundProzentBox = False
+        Me.txtNummer.EvrovanFormatEnabled = False
+        Me.txtNummer.EvrovanFormatString = "#,##0.00"
+        Me.txtNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtNummer.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtNummer.EvrovanOnFocusTextSelected = False
+        Me.txtNummer.EvrovanProzentAusgabeAktivieren = False
+        Me.txtNummer.EvrovanProzentText = "0,00000"
+        Me.txtNummer.EvrovanSetDefaultValue = True
+        Me.txtNummer.EvrovanWinContextMenuEnabled = False
         '
         'lblNummer
         '
@@ -207,16 +207,16 @@ Partial Class AdrDetailsKundenkartenPunkteEinloesen
         Me.txtBemerkung.Name = "txtBemerkung"
         Me.txtBemerkung.Size = New System.Drawing.Size(307, 56)
         Me.txtBemerkung.TabIndex = 44
-        Me.txtBemerkung.BelletraDataBoundProzentBox = False
-        Me.txtBemerkung.BelletraFormatEnabled = False
-        Me.txtBemerkung.BelletraFormatString = "#,##0.00"
-        Me.txtBemerkung.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Zahl
-        Me.txtBemerkung.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtBemerkung.BelletraOnFocusTextSelected = False
-        Me.txtBemerkung.BelletraProzentAusgabeAktivieren = False
-        Me.txtBemerkung.BelletraProzentText = "0,00000"
-        Me.txtBemerkung.BelletraSetDefaultValue = True
-        Me.txtBemerkung.BelletraWinContextMenuEnabled = False
+        Me.txtBemerkung.EvrovanDataBoundProzentBox = False
+        Me.txtBemerkung.EvrovanFormatEnabled = False
+        Me.txtBemerkung.EvrovanFormatString = "#,##0.00"
+        Me.txtBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtBemerkung.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtBemerkung.EvrovanOnFocusTextSelected = False
+        Me.txtBemerkung.EvrovanProzentAusgabeAktivieren = False
+        Me.txtBemerkung.EvrovanProzentText = "0,00000"
+        Me.txtBemerkung.EvrovanSetDefaultValue = True
+        Me.txtBemerkung.EvrovanWinContextMenuEnabled = False
         '
         'Label2
         '
@@ -234,16 +234,16 @@ Partial Class AdrDetailsKundenkartenPunkteEinloesen
         Me.txtPunkteBuchen.Name = "txtPunkteBuchen"
         Me.txtPunkteBuchen.Size = New System.Drawing.Size(100, 22)
         Me.txtPunkteBuchen.TabIndex = 46
-        Me.txtPunkteBuchen.BelletraDataBoundProzentBox = False
-        Me.txtPunkteBuchen.BelletraFormatEnabled = False
-        Me.txtPunkteBuchen.BelletraFormatString = "#,##0.00"
-        Me.txtPunkteBuchen.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Zahl
-        Me.txtPunkteBuchen.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtPunkteBuchen.BelletraOnFocusTextSelected = False
-        Me.txtPunkteBuchen.BelletraProzentAusgabeAktivieren = False
-        Me.txtPunkteBuchen.BelletraProzentText = "0,00000"
-        Me.txtPunkteBuchen.BelletraSetDefaultValue = True
-        Me.txtPunkteBuchen.BelletraWinContextMenuEnabled = False
+        Me.txtPunkteBuchen.EvrovanDataBoundProzentBox = False
+        Me.txtPunkteBuchen.EvrovanFormatEnabled = False
+        Me.txtPunkteBuchen.EvrovanFormatString = "#,##0.00"
+        Me.txtPunkteBuchen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtPunkteBuchen.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtPunkteBuchen.EvrovanOnFocusTextSelected = False
+        Me.txtPunkteBuchen.EvrovanProzentAusgabeAktivieren = False
+        Me.txtPunkteBuchen.EvrovanProzentText = "0,00000"
+        Me.txtPunkteBuchen.EvrovanSetDefaultValue = True
+        Me.txtPunkteBuchen.EvrovanWinContextMenuEnabled = False
         '
         'grpBuchung
         '
@@ -285,9 +285,9 @@ Partial Class AdrDetailsKundenkartenPunkteEinloesen
         Me.cmd_PunkteBuchen.Belletra_BorderRadius = 0
         Me.cmd_PunkteBuchen.Belletra_BorderSize = 1
         Me.cmd_PunkteBuchen.Belletra_UseCustomFlatDesign = False
-        Me.cmd_PunkteBuchen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.SmallResize
-        Me.cmd_PunkteBuchen.BelletraClickOnEnter = False
-        Me.cmd_PunkteBuchen.BelletraImageKey = ""
+        Me.cmd_PunkteBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SmallResize
+        Me.cmd_PunkteBuchen.EvrovanClickOnEnter = False
+        Me.cmd_PunkteBuchen.EvrovanImageKey = ""
         '
         'Label3
         '
@@ -307,9 +307,9 @@ Partial Class AdrDetailsKundenkartenPunkteEinloesen
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "AdrDetailsKundenkartenPunkteEinloesen"
         Me.Text = "Kundenkartenpunkte einlösen"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = -4
-        Me.BelletraFormTabWithEnterEnabled = True
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = -4
+        Me.EvrovanFormTabWithEnterEnabled = True
         Me.grpKundenkartenPunkt.ResumeLayout(False)
         Me.grpKundenkartenPunkt.PerformLayout()
         CType(Me.bsKundenkartenPunkte, System.ComponentModel.ISupportInitialize).EndInit()
@@ -322,18 +322,18 @@ Partial Class AdrDetailsKundenkartenPunkteEinloesen
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents bsKundenkartenPunkte As System.Windows.Forms.BindingSource
     Friend WithEvents btnEnabledStatus As System.Windows.Forms.Button
-    Friend WithEvents txtPunktestand As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtPunktestand As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents txtSuchName As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtSuchName As Quatero.Controls.EvrovanTextBox
     Friend WithEvents lblName1 As System.Windows.Forms.Label
-    Friend WithEvents txtNummer As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtNummer As Quatero.Controls.EvrovanTextBox
     Friend WithEvents lblNummer As System.Windows.Forms.Label
-    Friend WithEvents txtBemerkung As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtBemerkung As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents txtPunkteBuchen As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtPunkteBuchen As Quatero.Controls.EvrovanTextBox
     Friend WithEvents grpBuchung As System.Windows.Forms.GroupBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents cmd_PunkteBuchen As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents txtKartenNr As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents cmd_PunkteBuchen As Quatero.Controls.EvrovanButton
+    Friend WithEvents txtKartenNr As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label4 As System.Windows.Forms.Label
 End Class

@@ -1,6 +1,6 @@
 Imports BelleTra.Adressen.Allgemein.AdrConnect
-Imports Belletra.Basis
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis
+Imports Quatero.Basis.Forms
 
 ''' <summary>
 ''' The mode passed to the constructor decides whether the booking credits or redeems points.
@@ -89,7 +89,7 @@ Public Class AdrDetailsKundenkartenPunkteEinloesen
 
                     ' Prüfen, ob überhaupt nutzbares Guthaben vorhanden ist
                     If Punkte < PunkteNeu Then
-                        BelletraMsgBox.Show("Sie können nicht mehr Punkte einlösen, als dem Kunden aktuell gutgeschrieben sind. Aktion wird abgebrochen.", BelletraMsgBoxStyle.DefaultWahl + BelletraMsgBoxStyle.OKOnly)
+                        EvrovanMsgBox.Show("Sie können nicht mehr Punkte einlösen, als dem Kunden aktuell gutgeschrieben sind. Aktion wird abgebrochen.", EvrovanMsgBoxStyle.DefaultWahl + EvrovanMsgBoxStyle.ButtonOKOnly)
                         Exit Sub
                     End If
 
@@ -102,12 +102,12 @@ Public Class AdrDetailsKundenkartenPunkteEinloesen
                 End If
 
             Else
-                BelletraMsgBox.Show("Ungültige Punkteeingabe, Aktion wird abgebrochen.", BelletraMsgBoxStyle.OnlyCritical)
+                EvrovanMsgBox.Show("Ungültige Punkteeingabe, Aktion wird abgebrochen.", EvrovanMsgBoxStyle.PictureCritical)
                 Exit Sub
             End If
 
         Else
-            BelletraMsgBox.Show("Es wurde noch keine Kundenkartennummer hinterlegt. Aktion kann nicht fortgesetzt werden.", BelletraMsgBoxStyle.OnlyCritical)
+            EvrovanMsgBox.Show("Es wurde noch keine Kundenkartennummer hinterlegt. Aktion kann nicht fortgesetzt werden.", EvrovanMsgBoxStyle.PictureCritical)
             Exit Sub
         End If
 

@@ -1,28 +1,28 @@
 Partial Class AdrDetailsLieferant
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents txtMinBestellwertNetto As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtMinBestellwertNetto As Quatero.Controls.EvrovanTextBox
     Friend WithEvents cmbMinBestellwertNettoHinweisTyp As System.Windows.Forms.ComboBox
     Friend WithEvents cmbMaxPosBestellanzahlHinweisTyp As System.Windows.Forms.ComboBox
-    Friend WithEvents txtMaxPosBestellanzahl As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtMaxPosBestellanzahl As Quatero.Controls.EvrovanTextBox
     Friend WithEvents lblMaxPosBestellanzahl As System.Windows.Forms.Label
     Friend WithEvents cmbMinPosBestellanzahlHinweisTyp As System.Windows.Forms.ComboBox
-    Friend WithEvents txtMinPosBestellanzahl As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtMinPosBestellanzahl As Quatero.Controls.EvrovanTextBox
     Friend WithEvents lblMinPosBestellanzahl As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents txt_Rabatt As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txt_Rabatt As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents txt_Kontaktperson As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txt_Kontaktperson As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents txt_UnsereKundennummer As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txt_UnsereKundennummer As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents txt_Verlagsauslieferung As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txt_Verlagsauslieferung As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents txt_verlagsstammNr As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txt_verlagsstammNr As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents txt_VerkehrsNr As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txt_VerkehrsNr As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents check_BestGruppieren As System.Windows.Forms.CheckBox
@@ -37,19 +37,19 @@ Partial Class AdrDetailsLieferant
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents group_Bedingung As System.Windows.Forms.GroupBox
     Friend WithEvents Label11 As System.Windows.Forms.Label
-    Friend WithEvents txt_Remissionstage As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents radio_Bedingung_Remission As Belletra.Basis.Controls.BelletraRadioButton
-    Friend WithEvents radio_Bedingung_Kommission As Belletra.Basis.Controls.BelletraRadioButton
-    Friend WithEvents radio_Bedingung_Nix As Belletra.Basis.Controls.BelletraRadioButton
-    Friend WithEvents BelletraToolStrip1 As Belletra.Controls.BelletraToolStrip
+    Friend WithEvents txt_Remissionstage As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents radio_Bedingung_Remission As Quatero.Controls.EvrovanRadioButton
+    Friend WithEvents radio_Bedingung_Kommission As Quatero.Controls.EvrovanRadioButton
+    Friend WithEvents radio_Bedingung_Nix As Quatero.Controls.EvrovanRadioButton
+    Friend WithEvents BelletraToolStrip1 As Quatero.Controls.EvrovanToolStrip
     Friend WithEvents cmd_Bestellvorgaenge As System.Windows.Forms.ToolStripButton
     Friend WithEvents btn_RechnungenErfassen As System.Windows.Forms.ToolStripButton
-    Friend WithEvents txt_LS_MWSTSatz_halb As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txt_LS_MWSTSatz_Voll As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txt_LS_MWSTSatz_halb As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txt_LS_MWSTSatz_Voll As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents Label14 As System.Windows.Forms.Label
-    Friend WithEvents txt_FrankoAb As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txt_FrankoAb As Quatero.Controls.EvrovanTextBox
     Friend WithEvents cmb_BAG As System.Windows.Forms.ComboBox
     Friend WithEvents cmb_Versandart As System.Windows.Forms.ComboBox
     Friend WithEvents dtp_AutoBestellung_ZeitSA As System.Windows.Forms.DateTimePicker
@@ -57,10 +57,10 @@ Partial Class AdrDetailsLieferant
     Friend WithEvents txt_ZeitSA As System.Windows.Forms.TextBox
     Friend WithEvents txt_ZeitWoche As System.Windows.Forms.TextBox
     Friend WithEvents txt_Versandbedingung_Binding As System.Windows.Forms.TextBox
-    Friend WithEvents btnPrev As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnNext As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
     Friend WithEvents cmbMinBestellgewichtHinweisTyp As System.Windows.Forms.ComboBox
-    Friend WithEvents txtMinBestellgewicht As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtMinBestellgewicht As Quatero.Controls.EvrovanTextBox
     Friend WithEvents lblMinBestGewicht As System.Windows.Forms.Label
     Friend WithEvents cmbMinBestellwertNettoBezeichnung As System.Windows.Forms.ComboBox
 End Class

@@ -1,13 +1,13 @@
 Imports BelleTra.Adressen.Allgemein
 Imports BelleTra.Adressen.Allgemein.Controls
-Imports Belletra.Basis.Controls
-Imports Belletra.Basis.Forms
+Imports Quatero.Controls
+Imports Quatero.Basis.Forms
 Imports Belletra.Basis.Forms.Plugin
 
 Imports belleTra.Basis.AdressEnums
 
 Partial Public Class AdrDetailsLieferant
-    Inherits BelletraForm
+    Inherits EvrovanForm
     Implements IAdrDetailForm
 
     Dim dt_IBU As New Belletra.Basis.tblAdressenBAG.AdressenBAGDataTable
@@ -17,14 +17,14 @@ Partial Public Class AdrDetailsLieferant
         InitializeComponent()
 
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
-        Me.BelletraFormAutoBackColorEnabled = False
-        Me.BelletraFormControlsEnabledSetzen = True
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnPrev)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnNext)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_isBarsortiment)
+        Me.EvrovanFormAutoBackColorEnabled = False
+        Me.EvrovanFormControlsEnabledSetzen = True
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnPrev)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnNext)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_isBarsortiment)
 
-        Me.BelletraFormMouseDownEnabled = True
-        Me.BelletraFormMouseDownOption.TriggerTreeView = True
+        Me.EvrovanFormMouseDownEnabled = True
+        Me.EvrovanFormMouseDownOption.TriggerTreeView = True
         Me.BackColor = Color.Transparent
         m_Adresse = nAdresse
         m_MainForm = nMainForm

@@ -1,9 +1,9 @@
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Forms
 Imports Belletra.Basis.Forms.Base
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.Datenbank
 
 Partial Public Class AdrDetailsLieferant
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
     Implements IAdrDetailForm
 
 #Region "Remissionsdaten nachträglich setzen"
@@ -14,7 +14,7 @@ Partial Public Class AdrDetailsLieferant
     Private Sub cmdRemidatenNachtraeglichSetzen_Click(sender As System.Object, e As System.EventArgs) Handles cmdRemidatenNachtraeglichSetzen.Click
 
         ' Einstellung der Remissionsdatenübernahme in die Vorgaben auslesen
-        Dim remiOption As Integer = Basis.Vorgaben.VorgabeInt.GetVorgabewert("BestRemDatenÜbernahme", 0)
+        Dim remiOption As Integer = Quatero.Basis.Vorgaben.VorgabeInt.GetVorgabewert("BestRemDatenÜbernahme", 0)
 
         Dim remiTxt As String = ""
         Dim sqlWhere As String = ""
@@ -42,17 +42,17 @@ Partial Public Class AdrDetailsLieferant
             Dim txt As String = "Die Einstellung 'Remissionsdaten des Lieferanten übernehmen' besagt, dass diese Daten nie übernommen werden. Einstellungen ändern?"
             Dim txt2 As String = "Einstellungen öffnen"
             Dim txt3 As String = "Nichts ändern"
-            Dim result5 As Basis.Forms.BelletraMsgBoxResult = Basis.Forms.BelletraMsgBox.Show(txt, BelletraMsgBoxStyle.YesNo Or BelletraMsgBoxStyle.Exclamation, txt2, txt3, "Einstellung prüfen")
-            If result5 = BelletraMsgBoxResult.Yes Then
-                Basis.Vorgaben.ProgramOptionsAufruf.OpenProgramOptions("Artikel", "Bestellungen", "Einstellungen Wareneingang", Nothing, True)
+            Dim result5 As Quatero.Basis.Forms.EvrovanMsgBoxResult = Quatero.Basis.Forms.EvrovanMsgBox.Show(txt, EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.PictureExclamation, txt2, txt3, "Einstellung prüfen")
+            If result5 = EvrovanMsgBoxResult.EvrovanYes Then
+                Quatero.Basis.Vorgaben.ProgramOptionsAufruf.OpenProgramOptions("Artikel", "Bestellungen", "Einstellungen Wareneingang", Nothing, True)
             End If
         Else
 
             Dim txt As String = String.Format("{0} Remissionsdaten von bereits gelieferten Bestellungen festlegen?", remiTxt)
 
-            Dim result4 As Basis.Forms.BelletraMsgBoxResult = Basis.Forms.BelletraMsgBox.Show(txt, BelletraMsgBoxStyle.YesNo, "RR-Daten setzen", "nicht setzen", "RR-Daten setzen")
+            Dim result4 As Quatero.Basis.Forms.EvrovanMsgBoxResult = Quatero.Basis.Forms.EvrovanMsgBox.Show(txt, EvrovanMsgBoxStyle.ButtonYesNo, "RR-Daten setzen", "nicht setzen", "RR-Daten setzen")
 
-            If result4 = BelletraMsgBoxResult.Yes Then
+            If result4 = EvrovanMsgBoxResult.EvrovanYes Then
                 Dim success As Boolean = False
 
                 Dim remiTage As Integer
@@ -95,10 +95,10 @@ Partial Public Class AdrDetailsLieferant
                 End If
 
                 If success Then
-                    Basis.Forms.BelletraMsgBox.Show("Die Remissionsdaten wurden aktualisiert.", BelletraMsgBoxStyle.OkOnly, "Remissionsdaten aktualisiert")
+                    Quatero.Basis.Forms.EvrovanMsgBox.Show("Die Remissionsdaten wurden aktualisiert.", EvrovanMsgBoxStyle.ButtonOKOnly, "Remissionsdaten aktualisiert")
                 Else
 
-                    Basis.Forms.BelletraMsgBox.Show("Fehler bei der Aktualisierung der Remissionsdaten. Es wurden keine Änderungen vorgenommen.", BelletraMsgBoxStyle.Exclamation, "Remissionsdaten nicht aktualisiert")
+                    Quatero.Basis.Forms.EvrovanMsgBox.Show("Fehler bei der Aktualisierung der Remissionsdaten. Es wurden keine Änderungen vorgenommen.", EvrovanMsgBoxStyle.PictureExclamation, "Remissionsdaten nicht aktualisiert")
                 End If
 
             End If
@@ -110,7 +110,7 @@ Partial Public Class AdrDetailsLieferant
         ' Values above 0 select a department. Setting SelectedValue in code does not raise
         ' SelectionChangeCommitted, so resetting to 0 does not show the warning again.
         If cmbAbteilung.SelectedValue > 0 Then
-            If Basis.Forms.BelletraMsgBox.Show("ACHTUNG-Diese Option löst eine Wannentrennung bei Ihrem Barsortiment aus. Bitte nur nach vorheriger Rücksprache mit dem BS aktivieren", BelletraMsgBoxStyle.YesNo, "Wannentrennung aktiviern", "Abbrechen") = BelletraMsgBoxResult.No Then
+            If Quatero.Basis.Forms.EvrovanMsgBox.Show("ACHTUNG-Diese Option löst eine Wannentrennung bei Ihrem Barsortiment aus. Bitte nur nach vorheriger Rücksprache mit dem BS aktivieren", EvrovanMsgBoxStyle.ButtonYesNo, "Wannentrennung aktiviern", "Abbrechen") = EvrovanMsgBoxResult.EvrovanNo Then
                 cmbAbteilung.SelectedValue = 0
             End If
         End If

@@ -1,5 +1,5 @@
 Partial Class AdrDetailsLieferant
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
@@ -9,11 +9,11 @@ Partial Class AdrDetailsLieferant
         Me.check_VEBestellungImmerEinzelstück = New System.Windows.Forms.CheckBox()
         Me.cmbBarsortimentProfil = New System.Windows.Forms.ComboBox()
         Me.check_isBarsortiment = New System.Windows.Forms.CheckBox()
-        Me.txtLief_Kalkulationsfaktor = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtLief_Kalkulationsfaktor = New Quatero.Controls.EvrovanTextBox()
         Me.Label15 = New System.Windows.Forms.Label()
         Me.cmbMinBestellwertNettoBezeichnung = New System.Windows.Forms.ComboBox()
         Me.cmbMinBestellgewichtHinweisTyp = New System.Windows.Forms.ComboBox()
-        Me.txtMinBestellgewicht = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtMinBestellgewicht = New Quatero.Controls.EvrovanTextBox()
         Me.lblMinBestGewicht = New System.Windows.Forms.Label()
         Me.check_BestGruppieren = New System.Windows.Forms.CheckBox()
         Me.check_VVA_Auslieferung = New System.Windows.Forms.CheckBox()
@@ -21,42 +21,42 @@ Partial Class AdrDetailsLieferant
         Me.check_ImmerVormerken = New System.Windows.Forms.CheckBox()
         Me.check_Bestell_Verlagsauslieferung = New System.Windows.Forms.CheckBox()
         Me.cmbMaxPosBestellanzahlHinweisTyp = New System.Windows.Forms.ComboBox()
-        Me.txtMaxPosBestellanzahl = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtMaxPosBestellanzahl = New Quatero.Controls.EvrovanTextBox()
         Me.lblMaxPosBestellanzahl = New System.Windows.Forms.Label()
         Me.cmbMinPosBestellanzahlHinweisTyp = New System.Windows.Forms.ComboBox()
-        Me.txtMinPosBestellanzahl = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtMinPosBestellanzahl = New Quatero.Controls.EvrovanTextBox()
         Me.lblMinPosBestellanzahl = New System.Windows.Forms.Label()
         Me.cmbMinBestellwertNettoHinweisTyp = New System.Windows.Forms.ComboBox()
-        Me.txtMinBestellwertNetto = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtMinBestellwertNetto = New Quatero.Controls.EvrovanTextBox()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.Label22 = New System.Windows.Forms.Label()
-        Me.txt_GLN = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txt_GLN = New Quatero.Controls.EvrovanTextBox()
         Me.cmb_Versandart = New System.Windows.Forms.ComboBox()
         Me.cmb_BAG = New System.Windows.Forms.ComboBox()
-        Me.txt_FrankoAb = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txt_FrankoAb = New Quatero.Controls.EvrovanTextBox()
         Me.check_VKNausAdresse = New System.Windows.Forms.CheckBox()
-        Me.txt_LS_MWSTSatz_halb = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txt_LS_MWSTSatz_halb = New Quatero.Controls.EvrovanTextBox()
         Me.Label8 = New System.Windows.Forms.Label()
         Me.Label14 = New System.Windows.Forms.Label()
         Me.Label7 = New System.Windows.Forms.Label()
-        Me.txt_LS_MWSTSatz_Voll = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txt_LS_MWSTSatz_Voll = New Quatero.Controls.EvrovanTextBox()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.Label12 = New System.Windows.Forms.Label()
-        Me.txt_Kontaktperson = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txt_Kontaktperson = New Quatero.Controls.EvrovanTextBox()
         Me.Label13 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
-        Me.txt_UnsereKundennummer = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txt_UnsereKundennummer = New Quatero.Controls.EvrovanTextBox()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.txt_Verlagsauslieferung = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txt_Verlagsauslieferung = New Quatero.Controls.EvrovanTextBox()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.txt_verlagsstammNr = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txt_verlagsstammNr = New Quatero.Controls.EvrovanTextBox()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.txt_VerkehrsNr = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txt_VerkehrsNr = New Quatero.Controls.EvrovanTextBox()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.txt_Rabatt = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txt_Rabatt_Binding = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txt_Rabatt = New Quatero.Controls.EvrovanTextBox()
+        Me.txt_Rabatt_Binding = New Quatero.Controls.EvrovanTextBox()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
-        Me.btnZeitenEintragen = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnZeitenEintragen = New Quatero.Controls.EvrovanButton()
         Me.dtp_AutoBestellung_ZeitSA = New System.Windows.Forms.DateTimePicker()
         Me.dtp_AutoBestellung_ZeitWoche = New System.Windows.Forms.DateTimePicker()
         Me.Label10 = New System.Windows.Forms.Label()
@@ -66,20 +66,20 @@ Partial Class AdrDetailsLieferant
         Me.txt_ZeitWoche = New System.Windows.Forms.TextBox()
         Me.group_Bedingung = New System.Windows.Forms.GroupBox()
         Me.Label11 = New System.Windows.Forms.Label()
-        Me.txt_Remissionstage = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.radio_Bedingung_Remission = New Belletra.Basis.Controls.BelletraRadioButton()
-        Me.radio_Bedingung_Kommission = New Belletra.Basis.Controls.BelletraRadioButton()
-        Me.radio_Bedingung_Nix = New Belletra.Basis.Controls.BelletraRadioButton()
+        Me.txt_Remissionstage = New Quatero.Controls.EvrovanTextBox()
+        Me.radio_Bedingung_Remission = New Quatero.Controls.EvrovanRadioButton()
+        Me.radio_Bedingung_Kommission = New Quatero.Controls.EvrovanRadioButton()
+        Me.radio_Bedingung_Nix = New Quatero.Controls.EvrovanRadioButton()
         Me.txt_Versandbedingung_Binding = New System.Windows.Forms.TextBox()
-        Me.cmdRemidatenNachtraeglichSetzen = New Belletra.Basis.Controls.BelletraButton()
-        Me.BelletraToolStrip1 = New Belletra.Controls.BelletraToolStrip()
+        Me.cmdRemidatenNachtraeglichSetzen = New Quatero.Controls.EvrovanButton()
+        Me.BelletraToolStrip1 = New Quatero.Controls.EvrovanToolStrip()
         Me.cmd_Bestellvorgaenge = New System.Windows.Forms.ToolStripButton()
         Me.btn_RechnungenErfassen = New System.Windows.Forms.ToolStripButton()
-        Me.btnPrev = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnNext = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnPrev = New Quatero.Controls.EvrovanButton()
+        Me.btnNext = New Quatero.Controls.EvrovanButton()
         Me.grpLieferantZuordnung = New System.Windows.Forms.GroupBox()
-        Me.cmdLoschenAuslieferung = New Belletra.Basis.Controls.BelletraButton()
-        Me.cmdLoschenZusammenschluss = New Belletra.Basis.Controls.BelletraButton()
+        Me.cmdLoschenAuslieferung = New Quatero.Controls.EvrovanButton()
+        Me.cmdLoschenZusammenschluss = New Quatero.Controls.EvrovanButton()
         Me.Label16 = New System.Windows.Forms.Label()
         Me.cmbAbbestellungAn = New System.Windows.Forms.ComboBox()
         Me.Label21 = New System.Windows.Forms.Label()
@@ -177,16 +177,16 @@ Partial Class AdrDetailsLieferant
         Me.txtLief_Kalkulationsfaktor.Name = "txtLief_Kalkulationsfaktor"
         Me.txtLief_Kalkulationsfaktor.Size = New System.Drawing.Size(75, 20)
         Me.txtLief_Kalkulationsfaktor.TabIndex = 15
-        Me.txtLief_Kalkulationsfaktor.BelletraDataBoundProzentBox = False
-        Me.txtLief_Kalkulationsfaktor.BelletraFormatEnabled = False
-        Me.txtLief_Kalkulationsfaktor.BelletraFormatString = "#,##0.00"
-        Me.txtLief_Kalkulationsfaktor.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Standard
-        Me.txtLief_Kalkulationsfaktor.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtLief_Kalkulationsfaktor.BelletraOnFocusTextSelected = False
-        Me.txtLief_Kalkulationsfaktor.BelletraProzentAusgabeAktivieren = False
-        Me.txtLief_Kalkulationsfaktor.BelletraProzentText = "0,00000"
-        Me.txtLief_Kalkulationsfaktor.BelletraSetDefaultValue = True
-        Me.txtLief_Kalkulationsfaktor.BelletraWinContextMenuEnabled = True
+        Me.txtLief_Kalkulationsfaktor.EvrovanDataBoundProzentBox = False
+        Me.txtLief_Kalkulationsfaktor.EvrovanFormatEnabled = False
+        Me.txtLief_Kalkulationsfaktor.EvrovanFormatString = "#,##0.00"
+        Me.txtLief_Kalkulationsfaktor.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtLief_Kalkulationsfaktor.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtLief_Kalkulationsfaktor.EvrovanOnFocusTextSelected = False
+        Me.txtLief_Kalkulationsfaktor.EvrovanProzentAusgabeAktivieren = False
+        Me.txtLief_Kalkulationsfaktor.EvrovanProzentText = "0,00000"
+        Me.txtLief_Kalkulationsfaktor.EvrovanSetDefaultValue = True
+        Me.txtLief_Kalkulationsfaktor.EvrovanWinContextMenuEnabled = True
         '
         'Label15
         '
@@ -225,16 +225,16 @@ Partial Class AdrDetailsLieferant
         Me.txtMinBestellgewicht.Name = "txtMinBestellgewicht"
         Me.txtMinBestellgewicht.Size = New System.Drawing.Size(75, 20)
         Me.txtMinBestellgewicht.TabIndex = 11
-        Me.txtMinBestellgewicht.BelletraDataBoundProzentBox = False
-        Me.txtMinBestellgewicht.BelletraFormatEnabled = False
-        Me.txtMinBestellgewicht.BelletraFormatString = "#,##0.00"
-        Me.txtMinBestellgewicht.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Standard
-        Me.txtMinBestellgewicht.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtMinBestellgewicht.BelletraOnFocusTextSelected = False
-        Me.txtMinBestellgewicht.BelletraProzentAusgabeAktivieren = False
-        Me.txtMinBestellgewicht.BelletraProzentText = "0,00000"
-        Me.txtMinBestellgewicht.BelletraSetDefaultValue = True
-        Me.txtMinBestellgewicht.BelletraWinContextMenuEnabled = True
+        Me.txtMinBestellgewicht.EvrovanDataBoundProzentBox = False
+        Me.txtMinBestellgewicht.EvrovanFormatEnabled = False
+        Me.txtMinBestellgewicht.EvrovanFormatString = "#,##0.00"
+        Me.txtMinBestellgewicht.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtMinBestellgewicht.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtMinBestellgewicht.EvrovanOnFocusTextSelected = False
+        Me.txtMinBestellgewicht.EvrovanProzentAusgabeAktivieren = False
+        Me.txtMinBestellgewicht.EvrovanProzentText = "0,00000"
+        Me.txtMinBestellgewicht.EvrovanSetDefaultValue = True
+        Me.txtMinBestellgewicht.EvrovanWinContextMenuEnabled = True
         '
         'lblMinBestGewicht
         '
@@ -318,16 +318,16 @@ Partial Class AdrDetailsLieferant
         Me.txtMaxPosBestellanzahl.Name = "txtMaxPosBestellanzahl"
         Me.txtMaxPosBestellanzahl.Size = New System.Drawing.Size(75, 20)
         Me.txtMaxPosBestellanzahl.TabIndex = 4
-        Me.txtMaxPosBestellanzahl.BelletraDataBoundProzentBox = False
-        Me.txtMaxPosBestellanzahl.BelletraFormatEnabled = False
-        Me.txtMaxPosBestellanzahl.BelletraFormatString = "#,##0.00"
-        Me.txtMaxPosBestellanzahl.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Standard
-        Me.txtMaxPosBestellanzahl.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtMaxPosBestellanzahl.BelletraOnFocusTextSelected = False
-        Me.txtMaxPosBestellanzahl.BelletraProzentAusgabeAktivieren = False
-        Me.txtMaxPosBestellanzahl.BelletraProzentText = "0,00000"
-        Me.txtMaxPosBestellanzahl.BelletraSetDefaultValue = True
-        Me.txtMaxPosBestellanzahl.BelletraWinContextMenuEnabled = True
+        Me.txtMaxPosBestellanzahl.EvrovanDataBoundProzentBox = False
+        Me.txtMaxPosBestellanzahl.EvrovanFormatEnabled = False
+        Me.txtMaxPosBestellanzahl.EvrovanFormatString = "#,##0.00"
+        Me.txtMaxPosBestellanzahl.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtMaxPosBestellanzahl.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtMaxPosBestellanzahl.EvrovanOnFocusTextSelected = False
+        Me.txtMaxPosBestellanzahl.EvrovanProzentAusgabeAktivieren = False
+        Me.txtMaxPosBestellanzahl.EvrovanProzentText = "0,00000"
+        Me.txtMaxPosBestellanzahl.EvrovanSetDefaultValue = True
+        Me.txtMaxPosBestellanzahl.EvrovanWinContextMenuEnabled = True
         '
         'lblMaxPosBestellanzahl
         '
@@ -356,16 +356,16 @@ Partial Class AdrDetailsLieferant
         Me.txtMinPosBestellanzahl.Name = "txtMinPosBestellanzahl"
         Me.txtMinPosBestellanzahl.Size = New System.Drawing.Size(75, 20)
         Me.txtMinPosBestellanzahl.TabIndex = 2
-        Me.txtMinPosBestellanzahl.BelletraDataBoundProzentBox = False
-        Me.txtMinPosBestellanzahl.BelletraFormatEnabled = False
-        Me.txtMinPosBestellanzahl.BelletraFormatString = "#,##0,00"
-        Me.txtMinPosBestellanzahl.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Standard
-        Me.txtMinPosBestellanzahl.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtMinPosBestellanzahl.BelletraOnFocusTextSelected = False
-        Me.txtMinPosBestellanzahl.BelletraProzentAusgabeAktivieren = False
-        Me.txtMinPosBestellanzahl.BelletraProzentText = "0,00000"
-        Me.txtMinPosBestellanzahl.BelletraSetDefaultValue = True
-        Me.txtMinPosBestellanzahl.BelletraWinContextMenuEnabled = True
+        Me.txtMinPosBestellanzahl.EvrovanDataBoundProzentBox = False
+        Me.txtMinPosBestellanzahl.EvrovanFormatEnabled = False
+        Me.txtMinPosBestellanzahl.EvrovanFormatString = "#,##0,00"
+        Me.txtMinPosBestellanzahl.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtMinPosBestellanzahl.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtMinPosBestellanzahl.EvrovanOnFocusTextSelected = False
+        Me.txtMinPosBestellanzahl.EvrovanProzentAusgabeAktivieren = False
+        Me.txtMinPosBestellanzahl.EvrovanProzentText = "0,00000"
+        Me.txtMinPosBestellanzahl.EvrovanSetDefaultValue = True
+        Me.txtMinPosBestellanzahl.EvrovanWinContextMenuEnabled = True
         '
         'lblMinPosBestellanzahl
         '
@@ -394,16 +394,16 @@ Partial Class AdrDetailsLieferant
         Me.txtMinBestellwertNetto.Name = "txtMinBestellwertNetto"
         Me.txtMinBestellwertNetto.Size = New System.Drawing.Size(75, 20)
         Me.txtMinBestellwertNetto.TabIndex = 0
-        Me.txtMinBestellwertNetto.BelletraDataBoundProzentBox = False
-        Me.txtMinBestellwertNetto.BelletraFormatEnabled = False
-        Me.txtMinBestellwertNetto.BelletraFormatString = "#,##0.00 €"
-        Me.txtMinBestellwertNetto.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Standard
-        Me.txtMinBestellwertNetto.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtMinBestellwertNetto.BelletraOnFocusTextSelected = False
-        Me.txtMinBestellwertNetto.BelletraProzentAusgabeAktivieren = False
-        Me.txtMinBestellwertNetto.BelletraProzentText = "0,00000"
-        Me.txtMinBestellwertNetto.BelletraSetDefaultValue = True
-        Me.txtMinBestellwertNetto.BelletraWinContextMenuEnabled = True
+        Me.txtMinBestellwertNetto.EvrovanDataBoundProzentBox = False
+        Me.txtMinBestellwertNetto.EvrovanFormatEnabled = False
+        Me.txtMinBestellwertNetto.EvrovanFormatString = "#,##0.00 €"
+        Me.txtMinBestellwertNetto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtMinBestellwertNetto.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtMinBestellwertNetto.EvrovanOnFocusTextSelected = False
+        Me.txtMinBestellwertNetto.EvrovanProzentAusgabeAktivieren = False
+        Me.txtMinBestellwertNetto.EvrovanProzentText = "0,00000"
+        Me.txtMinBestellwertNetto.EvrovanSetDefaultValue = True
+        Me.txtMinBestellwertNetto.EvrovanWinContextMenuEnabled = True
         '
         'GroupBox2
         '
@@ -461,16 +461,16 @@ Partial Class AdrDetailsLieferant
         Me.txt_GLN.Name = "txt_GLN"
         Me.txt_GLN.Size = New System.Drawing.Size(223, 20)
         Me.txt_GLN.TabIndex = 3
-        Me.txt_GLN.BelletraDataBoundProzentBox = False
-        Me.txt_GLN.BelletraFormatEnabled = False
-        Me.txt_GLN.BelletraFormatString = "#,##0.00"
-        Me.txt_GLN.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Standard
-        Me.txt_GLN.BelletraOnFocusCursorOnTextEnd = False
-        Me.txt_GLN.BelletraOnFocusTextSelected = False
-        Me.txt_GLN.BelletraProzentAusgabeAktivieren = False
-        Me.txt_GLN.BelletraProzentText = "0,00000"
-        Me.txt_GLN.BelletraSetDefaultValue = True
-        Me.txt_GLN.BelletraWinContextMenuEnabled = True
+        Me.txt_GLN.EvrovanDataBoundProzentBox = False
+        Me.txt_GLN.EvrovanFormatEnabled = False
+        Me.txt_GLN.EvrovanFormatString = "#,##0.00"
+        Me.txt_GLN.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txt_GLN.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txt_GLN.EvrovanOnFocusTextSelected = False
+        Me.txt_GLN.EvrovanProzentAusgabeAktivieren = False
+        Me.txt_GLN.EvrovanProzentText = "0,00000"
+        Me.txt_GLN.EvrovanSetDefaultValue = True
+        Me.txt_GLN.EvrovanWinContextMenuEnabled = True
         '
         'cmb_Versandart
         '
@@ -499,16 +499,16 @@ Partial Class AdrDetailsLieferant
         Me.txt_FrankoAb.Name = "txt_FrankoAb"
         Me.txt_FrankoAb.Size = New System.Drawing.Size(78, 20)
         Me.txt_FrankoAb.TabIndex = 7
-        Me.txt_FrankoAb.BelletraDataBoundProzentBox = False
-        Me.txt_FrankoAb.BelletraFormatEnabled = True
-        Me.txt_FrankoAb.BelletraFormatString = "#,##0.00 €"
-        Me.txt_FrankoAb.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Standard
-        Me.txt_FrankoAb.BelletraOnFocusCursorOnTextEnd = False
-        Me.txt_FrankoAb.BelletraOnFocusTextSelected = False
-        Me.txt_FrankoAb.BelletraProzentAusgabeAktivieren = False
-        Me.txt_FrankoAb.BelletraProzentText = "0,00000"
-        Me.txt_FrankoAb.BelletraSetDefaultValue = True
-        Me.txt_FrankoAb.BelletraWinContextMenuEnabled = True
+        Me.txt_FrankoAb.EvrovanDataBoundProzentBox = False
+        Me.txt_FrankoAb.EvrovanFormatEnabled = True
+        Me.txt_FrankoAb.EvrovanFormatString = "#,##0.00 €"
+        Me.txt_FrankoAb.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txt_FrankoAb.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txt_FrankoAb.EvrovanOnFocusTextSelected = False
+        Me.txt_FrankoAb.EvrovanProzentAusgabeAktivieren = False
+        Me.txt_FrankoAb.EvrovanProzentText = "0,00000"
+        Me.txt_FrankoAb.EvrovanSetDefaultValue = True
+        Me.txt_FrankoAb.EvrovanWinContextMenuEnabled = True
         '
         'check_VKNausAdresse
         '
@@ -528,16 +528,16 @@ Partial Class AdrDetailsLieferant
         Me.txt_LS_MWSTSatz_halb.Size = New System.Drawing.Size(78, 20)
         Me.txt_LS_MWSTSatz_halb.TabIndex = 6
         Me.txt_LS_MWSTSatz_halb.Text = "0"
-        Me.txt_LS_MWSTSatz_halb.BelletraDataBoundProzentBox = False
-        Me.txt_LS_MWSTSatz_halb.BelletraFormatEnabled = False
-        Me.txt_LS_MWSTSatz_halb.BelletraFormatString = "#,##0.00 %"
-        Me.txt_LS_MWSTSatz_halb.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Standard
-        Me.txt_LS_MWSTSatz_halb.BelletraOnFocusCursorOnTextEnd = False
-        Me.txt_LS_MWSTSatz_halb.BelletraOnFocusTextSelected = False
-        Me.txt_LS_MWSTSatz_halb.BelletraProzentAusgabeAktivieren = True
-        Me.txt_LS_MWSTSatz_halb.BelletraProzentText = "0,00000"
-        Me.txt_LS_MWSTSatz_halb.BelletraSetDefaultValue = True
-        Me.txt_LS_MWSTSatz_halb.BelletraWinContextMenuEnabled = True
+        Me.txt_LS_MWSTSatz_halb.EvrovanDataBoundProzentBox = False
+        Me.txt_LS_MWSTSatz_halb.EvrovanFormatEnabled = False
+        Me.txt_LS_MWSTSatz_halb.EvrovanFormatString = "#,##0.00 %"
+        Me.txt_LS_MWSTSatz_halb.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txt_LS_MWSTSatz_halb.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txt_LS_MWSTSatz_halb.EvrovanOnFocusTextSelected = False
+        Me.txt_LS_MWSTSatz_halb.EvrovanProzentAusgabeAktivieren = True
+        Me.txt_LS_MWSTSatz_halb.EvrovanProzentText = "0,00000"
+        Me.txt_LS_MWSTSatz_halb.EvrovanSetDefaultValue = True
+        Me.txt_LS_MWSTSatz_halb.EvrovanWinContextMenuEnabled = True
         '
         'Label8
         '
@@ -574,16 +574,16 @@ Partial Class AdrDetailsLieferant
         Me.txt_LS_MWSTSatz_Voll.Size = New System.Drawing.Size(78, 20)
         Me.txt_LS_MWSTSatz_Voll.TabIndex = 5
         Me.txt_LS_MWSTSatz_Voll.Text = "0"
-        Me.txt_LS_MWSTSatz_Voll.BelletraDataBoundProzentBox = False
-        Me.txt_LS_MWSTSatz_Voll.BelletraFormatEnabled = False
-        Me.txt_LS_MWSTSatz_Voll.BelletraFormatString = "#,##0.00 %"
-        Me.txt_LS_MWSTSatz_Voll.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Standard
-        Me.txt_LS_MWSTSatz_Voll.BelletraOnFocusCursorOnTextEnd = False
-        Me.txt_LS_MWSTSatz_Voll.BelletraOnFocusTextSelected = False
-        Me.txt_LS_MWSTSatz_Voll.BelletraProzentAusgabeAktivieren = True
-        Me.txt_LS_MWSTSatz_Voll.BelletraProzentText = "0,00000"
-        Me.txt_LS_MWSTSatz_Voll.BelletraSetDefaultValue = True
-        Me.txt_LS_MWSTSatz_Voll.BelletraWinContextMenuEnabled = True
+        Me.txt_LS_MWSTSatz_Voll.EvrovanDataBoundProzentBox = False
+        Me.txt_LS_MWSTSatz_Voll.EvrovanFormatEnabled = False
+        Me.txt_LS_MWSTSatz_Voll.EvrovanFormatString = "#,##0.00 %"
+        Me.txt_LS_MWSTSatz_Voll.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txt_LS_MWSTSatz_Voll.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txt_LS_MWSTSatz_Voll.EvrovanOnFocusTextSelected = False
+        Me.txt_LS_MWSTSatz_Voll.EvrovanProzentAusgabeAktivieren = True
+        Me.txt_LS_MWSTSatz_Voll.EvrovanProzentText = "0,00000"
+        Me.txt_LS_MWSTSatz_Voll.EvrovanSetDefaultValue = True
+        Me.txt_LS_MWSTSatz_Voll.EvrovanWinContextMenuEnabled = True
         '
         'Label6
         '
@@ -612,16 +612,16 @@ Partial Class AdrDetailsLieferant
         Me.txt_Kontaktperson.Name = "txt_Kontaktperson"
         Me.txt_Kontaktperson.Size = New System.Drawing.Size(223, 20)
         Me.txt_Kontaktperson.TabIndex = 6
-        Me.txt_Kontaktperson.BelletraDataBoundProzentBox = False
-        Me.txt_Kontaktperson.BelletraFormatEnabled = False
-        Me.txt_Kontaktperson.BelletraFormatString = "#,##0.00"
-        Me.txt_Kontaktperson.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Standard
-        Me.txt_Kontaktperson.BelletraOnFocusCursorOnTextEnd = False
-        Me.txt_Kontaktperson.BelletraOnFocusTextSelected = False
-        Me.txt_Kontaktperson.BelletraProzentAusgabeAktivieren = False
-        Me.txt_Kontaktperson.BelletraProzentText = "0,00000"
-        Me.txt_Kontaktperson.BelletraSetDefaultValue = True
-        Me.txt_Kontaktperson.BelletraWinContextMenuEnabled = True
+        Me.txt_Kontaktperson.EvrovanDataBoundProzentBox = False
+        Me.txt_Kontaktperson.EvrovanFormatEnabled = False
+        Me.txt_Kontaktperson.EvrovanFormatString = "#,##0.00"
+        Me.txt_Kontaktperson.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txt_Kontaktperson.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txt_Kontaktperson.EvrovanOnFocusTextSelected = False
+        Me.txt_Kontaktperson.EvrovanProzentAusgabeAktivieren = False
+        Me.txt_Kontaktperson.EvrovanProzentText = "0,00000"
+        Me.txt_Kontaktperson.EvrovanSetDefaultValue = True
+        Me.txt_Kontaktperson.EvrovanWinContextMenuEnabled = True
         '
         'Label13
         '
@@ -650,16 +650,16 @@ Partial Class AdrDetailsLieferant
         Me.txt_UnsereKundennummer.Name = "txt_UnsereKundennummer"
         Me.txt_UnsereKundennummer.Size = New System.Drawing.Size(223, 20)
         Me.txt_UnsereKundennummer.TabIndex = 5
-        Me.txt_UnsereKundennummer.BelletraDataBoundProzentBox = False
-        Me.txt_UnsereKundennummer.BelletraFormatEnabled = False
-        Me.txt_UnsereKundennummer.BelletraFormatString = "#,##0.00"
-        Me.txt_UnsereKundennummer.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Standard
-        Me.txt_UnsereKundennummer.BelletraOnFocusCursorOnTextEnd = False
-        Me.txt_UnsereKundennummer.BelletraOnFocusTextSelected = False
-        Me.txt_UnsereKundennummer.BelletraProzentAusgabeAktivieren = False
-        Me.txt_UnsereKundennummer.BelletraProzentText = "0,00000"
-        Me.txt_UnsereKundennummer.BelletraSetDefaultValue = True
-        Me.txt_UnsereKundennummer.BelletraWinContextMenuEnabled = True
+        Me.txt_UnsereKundennummer.EvrovanDataBoundProzentBox = False
+        Me.txt_UnsereKundennummer.EvrovanFormatEnabled = False
+        Me.txt_UnsereKundennummer.EvrovanFormatString = "#,##0.00"
+        Me.txt_UnsereKundennummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txt_UnsereKundennummer.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txt_UnsereKundennummer.EvrovanOnFocusTextSelected = False
+        Me.txt_UnsereKundennummer.EvrovanProzentAusgabeAktivieren = False
+        Me.txt_UnsereKundennummer.EvrovanProzentText = "0,00000"
+        Me.txt_UnsereKundennummer.EvrovanSetDefaultValue = True
+        Me.txt_UnsereKundennummer.EvrovanWinContextMenuEnabled = True
         '
         'Label4
         '
@@ -679,16 +679,16 @@ Partial Class AdrDetailsLieferant
         Me.txt_Verlagsauslieferung.Name = "txt_Verlagsauslieferung"
         Me.txt_Verlagsauslieferung.Size = New System.Drawing.Size(223, 20)
         Me.txt_Verlagsauslieferung.TabIndex = 4
-        Me.txt_Verlagsauslieferung.BelletraDataBoundProzentBox = False
-        Me.txt_Verlagsauslieferung.BelletraFormatEnabled = False
-        Me.txt_Verlagsauslieferung.BelletraFormatString = "#,##0.00"
-        Me.txt_Verlagsauslieferung.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Standard
-        Me.txt_Verlagsauslieferung.BelletraOnFocusCursorOnTextEnd = False
-        Me.txt_Verlagsauslieferung.BelletraOnFocusTextSelected = False
-        Me.txt_Verlagsauslieferung.BelletraProzentAusgabeAktivieren = False
-        Me.txt_Verlagsauslieferung.BelletraProzentText = "0,00000"
-        Me.txt_Verlagsauslieferung.BelletraSetDefaultValue = True
-        Me.txt_Verlagsauslieferung.BelletraWinContextMenuEnabled = True
+        Me.txt_Verlagsauslieferung.EvrovanDataBoundProzentBox = False
+        Me.txt_Verlagsauslieferung.EvrovanFormatEnabled = False
+        Me.txt_Verlagsauslieferung.EvrovanFormatString = "#,##0.00"
+        Me.txt_Verlagsauslieferung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txt_Verlagsauslieferung.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txt_Verlagsauslieferung.EvrovanOnFocusTextSelected = False
+        Me.txt_Verlagsauslieferung.EvrovanProzentAusgabeAktivieren = False
+        Me.txt_Verlagsauslieferung.EvrovanProzentText = "0,00000"
+        Me.txt_Verlagsauslieferung.EvrovanSetDefaultValue = True
+        Me.txt_Verlagsauslieferung.EvrovanWinContextMenuEnabled = True
         '
         'Label3
         '
@@ -708,16 +708,16 @@ Partial Class AdrDetailsLieferant
         Me.txt_verlagsstammNr.Name = "txt_verlagsstammNr"
         Me.txt_verlagsstammNr.Size = New System.Drawing.Size(223, 20)
         Me.txt_verlagsstammNr.TabIndex = 3
-        Me.txt_verlagsstammNr.BelletraDataBoundProzentBox = False
-        Me.txt_verlagsstammNr.BelletraFormatEnabled = False
-        Me.txt_verlagsstammNr.BelletraFormatString = "#,##0.00"
-        Me.txt_verlagsstammNr.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Standard
-        Me.txt_verlagsstammNr.BelletraOnFocusCursorOnTextEnd = False
-        Me.txt_verlagsstammNr.BelletraOnFocusTextSelected = False
-        Me.txt_verlagsstammNr.BelletraProzentAusgabeAktivieren = False
-        Me.txt_verlagsstammNr.BelletraProzentText = "0,00000"
-        Me.txt_verlagsstammNr.BelletraSetDefaultValue = True
-        Me.txt_verlagsstammNr.BelletraWinContextMenuEnabled = True
+        Me.txt_verlagsstammNr.EvrovanDataBoundProzentBox = False
+        Me.txt_verlagsstammNr.EvrovanFormatEnabled = False
+        Me.txt_verlagsstammNr.EvrovanFormatString = "#,##0.00"
+        Me.txt_verlagsstammNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txt_verlagsstammNr.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txt_verlagsstammNr.EvrovanOnFocusTextSelected = False
+        Me.txt_verlagsstammNr.EvrovanProzentAusgabeAktivieren = False
+        Me.txt_verlagsstammNr.EvrovanProzentText = "0,00000"
+        Me.txt_verlagsstammNr.EvrovanSetDefaultValue = True
+        Me.txt_verlagsstammNr.EvrovanWinContextMenuEnabled = True
         '
         'Label2
         '
@@ -735,16 +735,16 @@ Partial Class AdrDetailsLieferant
         Me.txt_VerkehrsNr.Name = "txt_VerkehrsNr"
         Me.txt_VerkehrsNr.Size = New System.Drawing.Size(78, 20)
         Me.txt_VerkehrsNr.TabIndex = 1
-        Me.txt_VerkehrsNr.BelletraDataBoundProzentBox = False
-        Me.txt_VerkehrsNr.BelletraFormatEnabled = False
-        Me.txt_VerkehrsNr.BelletraFormatString = "#,##0.00"
-        Me.txt_VerkehrsNr.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Standard
-        Me.txt_VerkehrsNr.BelletraOnFocusCursorOnTextEnd = False
-        Me.txt_VerkehrsNr.BelletraOnFocusTextSelected = False
-        Me.txt_VerkehrsNr.BelletraProzentAusgabeAktivieren = False
-        Me.txt_VerkehrsNr.BelletraProzentText = "0,00000"
-        Me.txt_VerkehrsNr.BelletraSetDefaultValue = True
-        Me.txt_VerkehrsNr.BelletraWinContextMenuEnabled = True
+        Me.txt_VerkehrsNr.EvrovanDataBoundProzentBox = False
+        Me.txt_VerkehrsNr.EvrovanFormatEnabled = False
+        Me.txt_VerkehrsNr.EvrovanFormatString = "#,##0.00"
+        Me.txt_VerkehrsNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txt_VerkehrsNr.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txt_VerkehrsNr.EvrovanOnFocusTextSelected = False
+        Me.txt_VerkehrsNr.EvrovanProzentAusgabeAktivieren = False
+        Me.txt_VerkehrsNr.EvrovanProzentText = "0,00000"
+        Me.txt_VerkehrsNr.EvrovanSetDefaultValue = True
+        Me.txt_VerkehrsNr.EvrovanWinContextMenuEnabled = True
         '
         'Label1
         '
@@ -763,16 +763,16 @@ Partial Class AdrDetailsLieferant
         Me.txt_Rabatt.Size = New System.Drawing.Size(78, 20)
         Me.txt_Rabatt.TabIndex = 0
         Me.txt_Rabatt.Text = "0,00"
-        Me.txt_Rabatt.BelletraDataBoundProzentBox = False
-        Me.txt_Rabatt.BelletraFormatEnabled = False
-        Me.txt_Rabatt.BelletraFormatString = "#,##0.00"
-        Me.txt_Rabatt.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Standard
-        Me.txt_Rabatt.BelletraOnFocusCursorOnTextEnd = False
-        Me.txt_Rabatt.BelletraOnFocusTextSelected = False
-        Me.txt_Rabatt.BelletraProzentAusgabeAktivieren = False
-        Me.txt_Rabatt.BelletraProzentText = "0,00000"
-        Me.txt_Rabatt.BelletraSetDefaultValue = True
-        Me.txt_Rabatt.BelletraWinContextMenuEnabled = False
+        Me.txt_Rabatt.EvrovanDataBoundProzentBox = False
+        Me.txt_Rabatt.EvrovanFormatEnabled = False
+        Me.txt_Rabatt.EvrovanFormatString = "#,##0.00"
+        Me.txt_Rabatt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txt_Rabatt.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txt_Rabatt.EvrovanOnFocusTextSelected = False
+        Me.txt_Rabatt.EvrovanProzentAusgabeAktivieren = False
+        Me.txt_Rabatt.EvrovanProzentText = "0,00000"
+        Me.txt_Rabatt.EvrovanSetDefaultValue = True
+        Me.txt_Rabatt.EvrovanWinContextMenuEnabled = False
         '
         'txt_Rabatt_Binding
         '
@@ -782,16 +782,16 @@ Partial Class AdrDetailsLieferant
         Me.txt_Rabatt_Binding.Size = New System.Drawing.Size(78, 20)
         Me.txt_Rabatt_Binding.TabIndex = 27
         Me.txt_Rabatt_Binding.Text = "0,00"
-        Me.txt_Rabatt_Binding.BelletraDataBoundProzentBox = False
-        Me.txt_Rabatt_Binding.BelletraFormatEnabled = False
-        Me.txt_Rabatt_Binding.BelletraFormatString = "#,##0.00"
-        Me.txt_Rabatt_Binding.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Standard
-        Me.txt_Rabatt_Binding.BelletraOnFocusCursorOnTextEnd = False
-        Me.txt_Rabatt_Binding.BelletraOnFocusTextSelected = False
-        Me.txt_Rabatt_Binding.BelletraProzentAusgabeAktivieren = False
-        Me.txt_Rabatt_Binding.BelletraProzentText = "0,00000"
-        Me.txt_Rabatt_Binding.BelletraSetDefaultValue = True
-        Me.txt_Rabatt_Binding.BelletraWinContextMenuEnabled = False
+        Me.txt_Rabatt_Binding.EvrovanDataBoundProzentBox = False
+        Me.txt_Rabatt_Binding.EvrovanFormatEnabled = False
+        Me.txt_Rabatt_Binding.EvrovanFormatString = "#,##0.00"
+        Me.txt_Rabatt_Binding.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txt_Rabatt_Binding.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txt_Rabatt_Binding.EvrovanOnFocusTextSelected = False
+        Me.txt_Rabatt_Binding.EvrovanProzentAusgabeAktivieren = False
+        Me.txt_Rabatt_Binding.EvrovanProzentText = "0,00000"
+        Me.txt_Rabatt_Binding.EvrovanSetDefaultValue = True
+        Me.txt_Rabatt_Binding.EvrovanWinContextMenuEnabled = False
         '
         'GroupBox3
         '
@@ -836,9 +836,9 @@ Partial Class AdrDetailsLieferant
         Me.btnZeitenEintragen.Belletra_BorderRadius = 3
         Me.btnZeitenEintragen.Belletra_BorderSize = 1
         Me.btnZeitenEintragen.Belletra_UseCustomFlatDesign = False
-        Me.btnZeitenEintragen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnZeitenEintragen.BelletraClickOnEnter = False
-        Me.btnZeitenEintragen.BelletraImageKey = "Bearbeiten"
+        Me.btnZeitenEintragen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnZeitenEintragen.EvrovanClickOnEnter = False
+        Me.btnZeitenEintragen.EvrovanImageKey = "Bearbeiten"
         '
         'dtp_AutoBestellung_ZeitSA
         '
@@ -943,16 +943,16 @@ Partial Class AdrDetailsLieferant
         Me.txt_Remissionstage.Name = "txt_Remissionstage"
         Me.txt_Remissionstage.Size = New System.Drawing.Size(39, 20)
         Me.txt_Remissionstage.TabIndex = 3
-        Me.txt_Remissionstage.BelletraDataBoundProzentBox = False
-        Me.txt_Remissionstage.BelletraFormatEnabled = False
-        Me.txt_Remissionstage.BelletraFormatString = "#,##0.00"
-        Me.txt_Remissionstage.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Standard
-        Me.txt_Remissionstage.BelletraOnFocusCursorOnTextEnd = False
-        Me.txt_Remissionstage.BelletraOnFocusTextSelected = False
-        Me.txt_Remissionstage.BelletraProzentAusgabeAktivieren = False
-        Me.txt_Remissionstage.BelletraProzentText = "0,00000"
-        Me.txt_Remissionstage.BelletraSetDefaultValue = True
-        Me.txt_Remissionstage.BelletraWinContextMenuEnabled = True
+        Me.txt_Remissionstage.EvrovanDataBoundProzentBox = False
+        Me.txt_Remissionstage.EvrovanFormatEnabled = False
+        Me.txt_Remissionstage.EvrovanFormatString = "#,##0.00"
+        Me.txt_Remissionstage.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txt_Remissionstage.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txt_Remissionstage.EvrovanOnFocusTextSelected = False
+        Me.txt_Remissionstage.EvrovanProzentAusgabeAktivieren = False
+        Me.txt_Remissionstage.EvrovanProzentText = "0,00000"
+        Me.txt_Remissionstage.EvrovanSetDefaultValue = True
+        Me.txt_Remissionstage.EvrovanWinContextMenuEnabled = True
         '
         'radio_Bedingung_Remission
         '
@@ -964,7 +964,7 @@ Partial Class AdrDetailsLieferant
         Me.radio_Bedingung_Remission.TabStop = True
         Me.radio_Bedingung_Remission.Text = "Remission"
         Me.radio_Bedingung_Remission.UseVisualStyleBackColor = True
-        Me.radio_Bedingung_Remission.BelletraRadionButtonValue = 0
+        Me.radio_Bedingung_Remission.EvrovanRadionButtonValue = 0
         '
         'radio_Bedingung_Kommission
         '
@@ -976,7 +976,7 @@ Partial Class AdrDetailsLieferant
         Me.radio_Bedingung_Kommission.TabStop = True
         Me.radio_Bedingung_Kommission.Text = "Kommission"
         Me.radio_Bedingung_Kommission.UseVisualStyleBackColor = True
-        Me.radio_Bedingung_Kommission.BelletraRadionButtonValue = 0
+        Me.radio_Bedingung_Kommission.EvrovanRadionButtonValue = 0
         '
         'radio_Bedingung_Nix
         '
@@ -988,7 +988,7 @@ Partial Class AdrDetailsLieferant
         Me.radio_Bedingung_Nix.TabStop = True
         Me.radio_Bedingung_Nix.Text = "Nix"
         Me.radio_Bedingung_Nix.UseVisualStyleBackColor = True
-        Me.radio_Bedingung_Nix.BelletraRadionButtonValue = 0
+        Me.radio_Bedingung_Nix.EvrovanRadionButtonValue = 0
         '
         'txt_Versandbedingung_Binding
         '
@@ -1014,9 +1014,9 @@ Partial Class AdrDetailsLieferant
         Me.cmdRemidatenNachtraeglichSetzen.Belletra_BorderRadius = 3
         Me.cmdRemidatenNachtraeglichSetzen.Belletra_BorderSize = 1
         Me.cmdRemidatenNachtraeglichSetzen.Belletra_UseCustomFlatDesign = False
-        Me.cmdRemidatenNachtraeglichSetzen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.cmdRemidatenNachtraeglichSetzen.BelletraClickOnEnter = False
-        Me.cmdRemidatenNachtraeglichSetzen.BelletraImageKey = Nothing
+        Me.cmdRemidatenNachtraeglichSetzen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.cmdRemidatenNachtraeglichSetzen.EvrovanClickOnEnter = False
+        Me.cmdRemidatenNachtraeglichSetzen.EvrovanImageKey = Nothing
         '
         'BelletraToolStrip1
         '
@@ -1075,9 +1075,9 @@ Partial Class AdrDetailsLieferant
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'btnNext
         '
@@ -1100,9 +1100,9 @@ Partial Class AdrDetailsLieferant
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'grpLieferantZuordnung
         '
@@ -1153,9 +1153,9 @@ Partial Class AdrDetailsLieferant
         Me.cmdLoschenAuslieferung.Belletra_BorderRadius = 0
         Me.cmdLoschenAuslieferung.Belletra_BorderSize = 1
         Me.cmdLoschenAuslieferung.Belletra_UseCustomFlatDesign = False
-        Me.cmdLoschenAuslieferung.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.cmdLoschenAuslieferung.BelletraClickOnEnter = False
-        Me.cmdLoschenAuslieferung.BelletraImageKey = "Minus"
+        Me.cmdLoschenAuslieferung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.cmdLoschenAuslieferung.EvrovanClickOnEnter = False
+        Me.cmdLoschenAuslieferung.EvrovanImageKey = "Minus"
         '
         'cmdLoschenZusammenschluss
         '
@@ -1178,9 +1178,9 @@ Partial Class AdrDetailsLieferant
         Me.cmdLoschenZusammenschluss.Belletra_BorderRadius = 3
         Me.cmdLoschenZusammenschluss.Belletra_BorderSize = 1
         Me.cmdLoschenZusammenschluss.Belletra_UseCustomFlatDesign = False
-        Me.cmdLoschenZusammenschluss.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.cmdLoschenZusammenschluss.BelletraClickOnEnter = False
-        Me.cmdLoschenZusammenschluss.BelletraImageKey = "Minus"
+        Me.cmdLoschenZusammenschluss.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.cmdLoschenZusammenschluss.EvrovanClickOnEnter = False
+        Me.cmdLoschenZusammenschluss.EvrovanImageKey = "Minus"
         '
         'Label16
         '
@@ -1345,8 +1345,8 @@ Partial Class AdrDetailsLieferant
         Me.MinimumSize = New System.Drawing.Size(821, 543)
         Me.Name = "AdrDetailsLieferant"
         Me.Text = "AdrDetailsLieferant"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = -8
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = -8
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.GroupBox2.ResumeLayout(False)

@@ -1,14 +1,14 @@
 Imports Belletra.Basis.Enumerations
 <Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public Class AdrDetailsLieferant
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
     Implements IAdrDetailForm
 
     'Wird vom Windows Form-Designer benötigt.
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents txt_Rabatt_Binding As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtLief_Kalkulationsfaktor As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txt_Rabatt_Binding As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtLief_Kalkulationsfaktor As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label15 As Label
     Friend WithEvents grpLieferantZuordnung As GroupBox
     Friend WithEvents Label20 As Label
@@ -25,11 +25,11 @@ Partial Public Class AdrDetailsLieferant
     Friend WithEvents cmbLieferantTyp As ComboBox
     Friend WithEvents Label16 As Label
     Friend WithEvents cmbAbbestellungAn As ComboBox
-    Friend WithEvents cmdLoschenAuslieferung As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents cmdLoschenZusammenschluss As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents cmdLoschenAuslieferung As Quatero.Controls.EvrovanButton
+    Friend WithEvents cmdLoschenZusammenschluss As Quatero.Controls.EvrovanButton
     Friend WithEvents Label22 As Label
-    Friend WithEvents txt_GLN As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents btnZeitenEintragen As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents txt_GLN As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents btnZeitenEintragen As Quatero.Controls.EvrovanButton
     Friend WithEvents check_isBarsortiment As CheckBox
     Friend WithEvents cmbBarsortimentProfil As ComboBox
     ''' <summary>
@@ -37,7 +37,7 @@ Partial Public Class AdrDetailsLieferant
     ''' it exactly, including the ü.
     ''' </summary>
     Friend WithEvents check_VEBestellungImmerEinzelstück As CheckBox
-    Friend WithEvents cmdRemidatenNachtraeglichSetzen As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents cmdRemidatenNachtraeglichSetzen As Quatero.Controls.EvrovanButton
     Friend WithEvents Label17 As Label
     Friend WithEvents cmbAbteilung As ComboBox
 

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrDetailsLieferantBestellungen
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -20,38 +20,38 @@ Partial Class AdrDetailsLieferantBestellungen
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim BelletraDataGridViewDefaultColumn1 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn2 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn3 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn4 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn5 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn6 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn7 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn8 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn9 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn1 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn2 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn3 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn4 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn5 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn6 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn7 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn8 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn9 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrDetailsLieferantBestellungen))
-        Dim BelletraDataGridViewDefaultColumn10 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn11 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn12 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn13 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn14 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn15 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn16 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn17 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn10 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn11 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn12 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn13 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn14 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn15 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn16 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn17 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle4 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.splitRechnungen = New Belletra.Controls.BelletraSplitContainer()
+        Me.splitRechnungen = New Quatero.Controls.EvrovanSplitContainer()
         Me.btnEnabledStatus = New System.Windows.Forms.Button()
-        Me.grdBestellungen = New Belletra.Basis.Controls.BelletraDataGridView()
-        Me.bNavBestellungen = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.grdBestellungen = New Quatero.Controls.EvrovanDataGridView()
+        Me.bNavBestellungen = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.btnNext = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnPrev = New Belletra.Basis.Controls.BelletraButton()
-        Me.grdPositionen = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.btnNext = New Quatero.Controls.EvrovanButton()
+        Me.btnPrev = New Quatero.Controls.EvrovanButton()
+        Me.grdPositionen = New Quatero.Controls.EvrovanDataGridView()
         Me.Lfdnr = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Menge = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Zugewiesen = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -61,7 +61,7 @@ Partial Class AdrDetailsLieferantBestellungen
         Me.EinzelPreis = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Abholername = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Rabatt = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.bNavPositionen = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavPositionen = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
@@ -124,11 +124,11 @@ Partial Class AdrDetailsLieferantBestellungen
         Me.splitRechnungen.Size = New System.Drawing.Size(750, 458)
         Me.splitRechnungen.SplitterDistance = 186
         Me.splitRechnungen.TabIndex = 31
-        Me.splitRechnungen.BelletraSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
-        Me.splitRechnungen.BelletraSCPanel2MinSize = 25
-        Me.splitRechnungen.BelletraSCSplitterRegistryKey = "ADR_Details_RG_Splitter1"
-        Me.splitRechnungen.BelletraSCSplitterSaveOption = Belletra.Controls.BelletraSplitContainerSaveOption.Registry
-        Me.splitRechnungen.BelletraSplitterLineEnabled = True
+        Me.splitRechnungen.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
+        Me.splitRechnungen.EvrovanSCPanel2MinSize = 25
+        Me.splitRechnungen.EvrovanSCSplitterRegistryKey = "ADR_Details_RG_Splitter1"
+        Me.splitRechnungen.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.Registry
+        Me.splitRechnungen.EvrovanSplitterLineEnabled = True
         '
         'btnEnabledStatus
         '
@@ -153,7 +153,7 @@ Partial Class AdrDetailsLieferantBestellungen
         Me.grdBestellungen.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdBestellungen.Size = New System.Drawing.Size(744, 154)
         Me.grdBestellungen.TabIndex = 0
-        Me.grdBestellungen.BelletraDGVColsNotInvisible = Nothing
+        Me.grdBestellungen.EvrovanDGVColsNotInvisible = Nothing
         BelletraDataGridViewDefaultColumn1.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn1.Name = "Vorgang"
         BelletraDataGridViewDefaultColumn2.DisplayIndex = 0
@@ -174,18 +174,18 @@ Partial Class AdrDetailsLieferantBestellungen
         BelletraDataGridViewDefaultColumn9.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn9.Name = "öffnen"
         BelletraDataGridViewDefaultColumn9.Width = 30
-        Me.grdBestellungen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
-        Me.grdBestellungen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
-        Me.grdBestellungen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
-        Me.grdBestellungen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
-        Me.grdBestellungen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
-        Me.grdBestellungen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
-        Me.grdBestellungen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn7)
-        Me.grdBestellungen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn8)
-        Me.grdBestellungen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn9)
-        Me.grdBestellungen.BelletraDGVEditColumns = Nothing
-        Me.grdBestellungen.BelletraDGVRegistryKey = "ADR_Details_Rg_KopfDaten"
-        Me.grdBestellungen.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.Registry
+        Me.grdBestellungen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
+        Me.grdBestellungen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
+        Me.grdBestellungen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
+        Me.grdBestellungen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
+        Me.grdBestellungen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
+        Me.grdBestellungen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
+        Me.grdBestellungen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn7)
+        Me.grdBestellungen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn8)
+        Me.grdBestellungen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn9)
+        Me.grdBestellungen.EvrovanDGVEditColumns = Nothing
+        Me.grdBestellungen.EvrovanDGVRegistryKey = "ADR_Details_Rg_KopfDaten"
+        Me.grdBestellungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Registry
         '
         'bNavBestellungen
         '
@@ -243,9 +243,9 @@ Partial Class AdrDetailsLieferantBestellungen
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'btnPrev
         '
@@ -269,9 +269,9 @@ Partial Class AdrDetailsLieferantBestellungen
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'grdPositionen
         '
@@ -285,7 +285,7 @@ Partial Class AdrDetailsLieferantBestellungen
         Me.grdPositionen.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdPositionen.Size = New System.Drawing.Size(744, 209)
         Me.grdPositionen.TabIndex = 32
-        Me.grdPositionen.BelletraDGVColsNotInvisible = Nothing
+        Me.grdPositionen.EvrovanDGVColsNotInvisible = Nothing
         BelletraDataGridViewDefaultColumn10.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn10.Name = "Position"
         BelletraDataGridViewDefaultColumn10.Width = 35
@@ -310,17 +310,17 @@ Partial Class AdrDetailsLieferantBestellungen
         BelletraDataGridViewDefaultColumn17.Name = "Kopfnummer"
         BelletraDataGridViewDefaultColumn17.Visible = False
         BelletraDataGridViewDefaultColumn17.Width = 40
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn10)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn11)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn12)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn13)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn14)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn15)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn16)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn17)
-        Me.grdPositionen.BelletraDGVEditColumns = Nothing
-        Me.grdPositionen.BelletraDGVRegistryKey = "ADR_Details_Rg_PosDaten"
-        Me.grdPositionen.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.Registry
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn10)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn11)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn12)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn13)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn14)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn15)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn16)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn17)
+        Me.grdPositionen.EvrovanDGVEditColumns = Nothing
+        Me.grdPositionen.EvrovanDGVRegistryKey = "ADR_Details_Rg_PosDaten"
+        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Registry
         '
         'Lfdnr
         '
@@ -514,8 +514,8 @@ Partial Class AdrDetailsLieferantBestellungen
         Me.Controls.Add(Me.GroupBox2)
         Me.Name = "AdrDetailsLieferantBestellungen"
         Me.Text = "AdrDetailsLieferantBestellungen"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.GroupBox2.ResumeLayout(False)
         Me.splitRechnungen.Panel1.ResumeLayout(False)
         Me.splitRechnungen.Panel2.ResumeLayout(False)
@@ -535,17 +535,17 @@ Partial Class AdrDetailsLieferantBestellungen
 
     End Sub
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents splitRechnungen As Belletra.Controls.BelletraSplitContainer
+    Friend WithEvents splitRechnungen As Quatero.Controls.EvrovanSplitContainer
     Friend WithEvents btnEnabledStatus As System.Windows.Forms.Button
-    Friend WithEvents grdBestellungen As Belletra.Basis.Controls.BelletraDataGridView
-    Friend WithEvents bNavBestellungen As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents grdBestellungen As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bNavBestellungen As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents btnNext As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents btnPrev As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents grdPositionen As Belletra.Basis.Controls.BelletraDataGridView
-    Friend WithEvents bNavPositionen As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
+    Friend WithEvents grdPositionen As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bNavPositionen As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents bsBestellungenKopf As System.Windows.Forms.BindingSource

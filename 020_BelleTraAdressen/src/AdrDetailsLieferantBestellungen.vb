@@ -1,11 +1,11 @@
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Forms
 Imports Belletra.Basis.BelletraLogdateiFunktionen
 Imports BelleTra.Adressen.Allgemein
 
 Public Class AdrDetailsLieferantBestellungen
-    Inherits BelletraForm
+    Inherits EvrovanForm
     Implements IAdrDetailForm
 
 #Region "Membervar"
@@ -25,8 +25,8 @@ Public Class AdrDetailsLieferantBestellungen
         m_MainForm = nMainForm
 
         ' The prev and next buttons are kept out of the form-wide enabling of controls.
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnPrev)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnNext)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnPrev)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnNext)
 
     End Sub
 #End Region

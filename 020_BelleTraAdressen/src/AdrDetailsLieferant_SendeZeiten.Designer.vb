@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrDetailsLieferant_SendeZeiten
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -20,18 +20,18 @@ Partial Class AdrDetailsLieferant_SendeZeiten
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrDetailsLieferant_SendeZeiten))
-        Dim BelletraDataGridViewDefaultColumn1 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn2 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn3 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn4 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn5 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn6 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn7 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn8 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn9 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn1 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn2 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn3 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn4 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn5 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn6 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn7 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn8 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn9 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.btnMinus = New Belletra.Basis.Controls.BelletraButton()
-        Me.grdZeiten = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.btnMinus = New Quatero.Controls.EvrovanButton()
+        Me.grdZeiten = New Quatero.Controls.EvrovanDataGridView()
         Me.clmZeit = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clmSamstag = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.clmPrüfen = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -39,11 +39,11 @@ Partial Class AdrDetailsLieferant_SendeZeiten
         Me.chkSamstag = New System.Windows.Forms.CheckBox()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.btnZuweisen = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnZuweisen = New Quatero.Controls.EvrovanButton()
         Me.dtp_Zeit = New System.Windows.Forms.DateTimePicker()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
         Me.lblPruefenNach2 = New System.Windows.Forms.Label()
-        Me.txtPruefenMinuten = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtPruefenMinuten = New Quatero.Controls.EvrovanTextBox()
         Me.lblPruefenNach1 = New System.Windows.Forms.Label()
         Me.GroupBox1.SuspendLayout()
         CType(Me.grdZeiten, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -84,9 +84,9 @@ Partial Class AdrDetailsLieferant_SendeZeiten
         Me.btnMinus.Belletra_BorderRadius = 3
         Me.btnMinus.Belletra_BorderSize = 1
         Me.btnMinus.Belletra_UseCustomFlatDesign = False
-        Me.btnMinus.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Small
-        Me.btnMinus.BelletraClickOnEnter = False
-        Me.btnMinus.BelletraImageKey = "Minus"
+        Me.btnMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnMinus.EvrovanClickOnEnter = False
+        Me.btnMinus.EvrovanImageKey = "Minus"
         '
         'grdZeiten
         '
@@ -101,7 +101,7 @@ Partial Class AdrDetailsLieferant_SendeZeiten
         Me.grdZeiten.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdZeiten.Size = New System.Drawing.Size(387, 154)
         Me.grdZeiten.TabIndex = 1
-        Me.grdZeiten.BelletraDGVColsNotInvisible = Nothing
+        Me.grdZeiten.EvrovanDGVColsNotInvisible = Nothing
         BelletraDataGridViewDefaultColumn1.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn1.Name = "Vorgang"
         BelletraDataGridViewDefaultColumn2.DisplayIndex = 0
@@ -122,18 +122,18 @@ Partial Class AdrDetailsLieferant_SendeZeiten
         BelletraDataGridViewDefaultColumn9.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn9.Name = "öffnen"
         BelletraDataGridViewDefaultColumn9.Width = 30
-        Me.grdZeiten.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
-        Me.grdZeiten.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
-        Me.grdZeiten.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
-        Me.grdZeiten.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
-        Me.grdZeiten.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
-        Me.grdZeiten.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
-        Me.grdZeiten.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn7)
-        Me.grdZeiten.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn8)
-        Me.grdZeiten.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn9)
-        Me.grdZeiten.BelletraDGVEditColumns = Nothing
-        Me.grdZeiten.BelletraDGVRegistryKey = "ADR_Details_Rg_KopfDaten"
-        Me.grdZeiten.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.nothing
+        Me.grdZeiten.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
+        Me.grdZeiten.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
+        Me.grdZeiten.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
+        Me.grdZeiten.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
+        Me.grdZeiten.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
+        Me.grdZeiten.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
+        Me.grdZeiten.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn7)
+        Me.grdZeiten.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn8)
+        Me.grdZeiten.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn9)
+        Me.grdZeiten.EvrovanDGVEditColumns = Nothing
+        Me.grdZeiten.EvrovanDGVRegistryKey = "ADR_Details_Rg_KopfDaten"
+        Me.grdZeiten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         '
         'clmZeit
         '
@@ -217,9 +217,9 @@ Partial Class AdrDetailsLieferant_SendeZeiten
         Me.btnZuweisen.Belletra_BorderRadius = 0
         Me.btnZuweisen.Belletra_BorderSize = 1
         Me.btnZuweisen.Belletra_UseCustomFlatDesign = False
-        Me.btnZuweisen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Medium
-        Me.btnZuweisen.BelletraClickOnEnter = False
-        Me.btnZuweisen.BelletraImageKey = "Zuweisen"
+        Me.btnZuweisen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Medium
+        Me.btnZuweisen.EvrovanClickOnEnter = False
+        Me.btnZuweisen.EvrovanImageKey = "Zuweisen"
         '
         'dtp_Zeit
         '
@@ -268,16 +268,16 @@ Partial Class AdrDetailsLieferant_SendeZeiten
         Me.txtPruefenMinuten.Name = "txtPruefenMinuten"
         Me.txtPruefenMinuten.Size = New System.Drawing.Size(26, 20)
         Me.txtPruefenMinuten.TabIndex = 11
-        Me.txtPruefenMinuten.BelletraDataBoundProzentBox = False
-        Me.txtPruefenMinuten.BelletraFormatEnabled = False
-        Me.txtPruefenMinuten.BelletraFormatString = "#,##0,00"
-        Me.txtPruefenMinuten.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Numerisch
-        Me.txtPruefenMinuten.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtPruefenMinuten.BelletraOnFocusTextSelected = False
-        Me.txtPruefenMinuten.BelletraProzentAusgabeAktivieren = False
-        Me.txtPruefenMinuten.BelletraProzentText = "0,00000"
-        Me.txtPruefenMinuten.BelletraSetDefaultValue = True
-        Me.txtPruefenMinuten.BelletraWinContextMenuEnabled = True
+        Me.txtPruefenMinuten.EvrovanDataBoundProzentBox = False
+        Me.txtPruefenMinuten.EvrovanFormatEnabled = False
+        Me.txtPruefenMinuten.EvrovanFormatString = "#,##0,00"
+        Me.txtPruefenMinuten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtPruefenMinuten.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtPruefenMinuten.EvrovanOnFocusTextSelected = False
+        Me.txtPruefenMinuten.EvrovanProzentAusgabeAktivieren = False
+        Me.txtPruefenMinuten.EvrovanProzentText = "0,00000"
+        Me.txtPruefenMinuten.EvrovanSetDefaultValue = True
+        Me.txtPruefenMinuten.EvrovanWinContextMenuEnabled = True
         '
         'lblPruefenNach1
         '
@@ -298,9 +298,9 @@ Partial Class AdrDetailsLieferant_SendeZeiten
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "AdrDetailsLieferant_SendeZeiten"
         Me.Text = "Zeiten für das automatische Senden setzen"
-        Me.BelletraFormAutoBackColorEnabled = False
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormAutoBackColorEnabled = False
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.GroupBox1.ResumeLayout(False)
         CType(Me.grdZeiten, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox3.ResumeLayout(False)
@@ -311,17 +311,17 @@ Partial Class AdrDetailsLieferant_SendeZeiten
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents btnZuweisen As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnZuweisen As Quatero.Controls.EvrovanButton
     Friend WithEvents chkSamstag As System.Windows.Forms.CheckBox
     Friend WithEvents dtp_Zeit As System.Windows.Forms.DateTimePicker
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
-    Friend WithEvents grdZeiten As Belletra.Basis.Controls.BelletraDataGridView
-    Friend WithEvents btnMinus As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents grdZeiten As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents btnMinus As Quatero.Controls.EvrovanButton
     Friend WithEvents clmZeit As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents clmSamstag As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents clmPrüfen As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents clmID As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents lblPruefenNach1 As System.Windows.Forms.Label
     Friend WithEvents lblPruefenNach2 As System.Windows.Forms.Label
-    Friend WithEvents txtPruefenMinuten As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtPruefenMinuten As Quatero.Controls.EvrovanTextBox
 End Class

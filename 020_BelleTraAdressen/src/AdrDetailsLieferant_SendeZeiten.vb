@@ -1,9 +1,9 @@
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Forms
 Imports BelleTra.Adressen.Allgemein
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 
 Public Class AdrDetailsLieferant_SendeZeiten
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     Dim LieferantID As Integer
     Dim m_AktID As Integer = 0
@@ -60,13 +60,13 @@ Public Class AdrDetailsLieferant_SendeZeiten
         If Me.grdZeiten.SelectedRows.Count > 0 Then
             ' Only rows with a positive ID are deleted, and only after the user confirms.
             If Me.grdZeiten.SelectedRows(0).Cells("clmID").Value > 0 Then
-                Dim result As BelletraMsgBoxResult = BelletraMsgBox.Show("Ausgewählte Zeit löschen", BelletraMsgBoxStyle.YesNo)
-                If result = BelletraMsgBoxResult.Yes Then
+                Dim result As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Ausgewählte Zeit löschen", EvrovanMsgBoxStyle.ButtonYesNo)
+                If result = EvrovanMsgBoxResult.EvrovanYes Then
                     AdrConnect.SqlConnector.RunSql("DELETE From Adressen_Lieferanten_SendeZeiten WHERE ID=" & Me.grdZeiten.SelectedRows(0).Cells("clmID").Value, True, True, 30)
                 End If
             End If
         Else
-            Belletra.Basis.Forms.BelletraMsgBox.Show("Bitte wählen Sie die zu löschende Zeit", BelletraMsgBoxStyle.OkOnly)
+            Quatero.Basis.Forms.EvrovanMsgBox.Show("Bitte wählen Sie die zu löschende Zeit", EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
         ' Reloads after every click, including a declined delete.
         grdZeitenSetzen()
@@ -84,7 +84,7 @@ Public Class AdrDetailsLieferant_SendeZeiten
     End Sub
 
     Private Sub btnZuweisen_Click(sender As Object, e As EventArgs) Handles btnZuweisen.Click
-        Dim sqlI As New Belletra.Basis.Datenbank.SqlShortInsert("Adressen_Lieferanten_Sendezeiten")
+        Dim sqlI As New Quatero.Basis.Datenbank.SqlShortInsert("Adressen_Lieferanten_Sendezeiten")
         sqlI.AddFeldWithValue("LieferantID", LieferantID)
         ' The time is stored as text in the current culture's short time format, e.g. 07:30 under
         ' German settings.

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrDetailsPersonalZeiten
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -24,10 +24,10 @@ Partial Class AdrDetailsPersonalZeiten
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
-        Me.txtBonusZeit_Abends = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtBonusZeit_Abends = New Quatero.Controls.EvrovanTextBox()
         Me.Label25 = New System.Windows.Forms.Label()
         Me.Label26 = New System.Windows.Forms.Label()
-        Me.txtBonusZeit_Morgens = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtBonusZeit_Morgens = New Quatero.Controls.EvrovanTextBox()
         Me.Label27 = New System.Windows.Forms.Label()
         Me.Label28 = New System.Windows.Forms.Label()
         Me.grpGebuchteZeiten = New System.Windows.Forms.GroupBox()
@@ -36,53 +36,53 @@ Partial Class AdrDetailsPersonalZeiten
         Me.Label19 = New System.Windows.Forms.Label()
         Me.Von_Zeiten = New System.Windows.Forms.DateTimePicker()
         Me.grdZeiten = New System.Windows.Forms.DataGridView()
-        Me.bNavPersonalZeiten = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavPersonalZeiten = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.btnNeuArbeit = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.btnNeuPause = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.btnZeitLoeschen = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.btnPwAendern = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.cmdVorschau = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.cmdDrucken = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.cmdExport = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
+        Me.btnNeuArbeit = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.btnNeuPause = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.btnZeitLoeschen = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.btnPwAendern = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.cmdVorschau = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.cmdDrucken = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.cmdExport = New Quatero.Controls.EvrovanSmallToolStripButton()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.Label22 = New System.Windows.Forms.Label()
         Me.Label23 = New System.Windows.Forms.Label()
-        Me.txtDurchJahr = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtDurchJahr = New Quatero.Controls.EvrovanTextBox()
         Me.Label17 = New System.Windows.Forms.Label()
         Me.Label21 = New System.Windows.Forms.Label()
-        Me.txtDurchMonat = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtDurchMonat = New Quatero.Controls.EvrovanTextBox()
         Me.Label20 = New System.Windows.Forms.Label()
         Me.lblDurchWoche = New System.Windows.Forms.Label()
         Me.Label15 = New System.Windows.Forms.Label()
-        Me.txtVorJahr = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtDurchWoche = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtVorJahr = New Quatero.Controls.EvrovanTextBox()
+        Me.txtDurchWoche = New Quatero.Controls.EvrovanTextBox()
         Me.Label16 = New System.Windows.Forms.Label()
         Me.Label13 = New System.Windows.Forms.Label()
-        Me.txtVorMonat = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtVorMonat = New Quatero.Controls.EvrovanTextBox()
         Me.Label14 = New System.Windows.Forms.Label()
         Me.Label11 = New System.Windows.Forms.Label()
-        Me.txtVorWoche = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtVorWoche = New Quatero.Controls.EvrovanTextBox()
         Me.Label12 = New System.Windows.Forms.Label()
         Me.Label9 = New System.Windows.Forms.Label()
-        Me.txtAktJahr = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtAktJahr = New Quatero.Controls.EvrovanTextBox()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
-        Me.txtAktMonat = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtAktWoche = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtAktMonat = New Quatero.Controls.EvrovanTextBox()
+        Me.txtAktWoche = New Quatero.Controls.EvrovanTextBox()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.Label8 = New System.Windows.Forms.Label()
         Me.grpNeu = New System.Windows.Forms.GroupBox()
-        Me.txtZeitMonat = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtZeitMonat = New Quatero.Controls.EvrovanTextBox()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.txtZeitWoche = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtZeitWoche = New Quatero.Controls.EvrovanTextBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.btnNext = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnPrev = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnNext = New Quatero.Controls.EvrovanButton()
+        Me.btnPrev = New Quatero.Controls.EvrovanButton()
         Me.btnEnabledStatus = New System.Windows.Forms.Button()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.bsPersonalZeiten = New System.Windows.Forms.BindingSource(Me.components)
@@ -151,16 +151,16 @@ Partial Class AdrDetailsPersonalZeiten
         Me.txtBonusZeit_Abends.TabIndex = 49
         Me.txtBonusZeit_Abends.Text = "0.00"
         Me.txtBonusZeit_Abends.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtBonusZeit_Abends.BelletraDataBoundProzentBox = False
-        Me.txtBonusZeit_Abends.BelletraFormatEnabled = True
-        Me.txtBonusZeit_Abends.BelletraFormatString = ""
-        Me.txtBonusZeit_Abends.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraNummer
-        Me.txtBonusZeit_Abends.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtBonusZeit_Abends.BelletraOnFocusTextSelected = True
-        Me.txtBonusZeit_Abends.BelletraProzentAusgabeAktivieren = False
-        Me.txtBonusZeit_Abends.BelletraProzentText = "0,00000"
-        Me.txtBonusZeit_Abends.BelletraSetDefaultValue = True
-        Me.txtBonusZeit_Abends.BelletraWinContextMenuEnabled = True
+        Me.txtBonusZeit_Abends.EvrovanDataBoundProzentBox = False
+        Me.txtBonusZeit_Abends.EvrovanFormatEnabled = True
+        Me.txtBonusZeit_Abends.EvrovanFormatString = ""
+        Me.txtBonusZeit_Abends.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtBonusZeit_Abends.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtBonusZeit_Abends.EvrovanOnFocusTextSelected = True
+        Me.txtBonusZeit_Abends.EvrovanProzentAusgabeAktivieren = False
+        Me.txtBonusZeit_Abends.EvrovanProzentText = "0,00000"
+        Me.txtBonusZeit_Abends.EvrovanSetDefaultValue = True
+        Me.txtBonusZeit_Abends.EvrovanWinContextMenuEnabled = True
         '
         'Label25
         '
@@ -186,16 +186,16 @@ Partial Class AdrDetailsPersonalZeiten
         Me.txtBonusZeit_Morgens.TabIndex = 38
         Me.txtBonusZeit_Morgens.Text = "0.00"
         Me.txtBonusZeit_Morgens.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtBonusZeit_Morgens.BelletraDataBoundProzentBox = False
-        Me.txtBonusZeit_Morgens.BelletraFormatEnabled = True
-        Me.txtBonusZeit_Morgens.BelletraFormatString = ""
-        Me.txtBonusZeit_Morgens.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraNummer
-        Me.txtBonusZeit_Morgens.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtBonusZeit_Morgens.BelletraOnFocusTextSelected = True
-        Me.txtBonusZeit_Morgens.BelletraProzentAusgabeAktivieren = False
-        Me.txtBonusZeit_Morgens.BelletraProzentText = "0,00000"
-        Me.txtBonusZeit_Morgens.BelletraSetDefaultValue = True
-        Me.txtBonusZeit_Morgens.BelletraWinContextMenuEnabled = True
+        Me.txtBonusZeit_Morgens.EvrovanDataBoundProzentBox = False
+        Me.txtBonusZeit_Morgens.EvrovanFormatEnabled = True
+        Me.txtBonusZeit_Morgens.EvrovanFormatString = ""
+        Me.txtBonusZeit_Morgens.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtBonusZeit_Morgens.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtBonusZeit_Morgens.EvrovanOnFocusTextSelected = True
+        Me.txtBonusZeit_Morgens.EvrovanProzentAusgabeAktivieren = False
+        Me.txtBonusZeit_Morgens.EvrovanProzentText = "0,00000"
+        Me.txtBonusZeit_Morgens.EvrovanSetDefaultValue = True
+        Me.txtBonusZeit_Morgens.EvrovanWinContextMenuEnabled = True
         '
         'Label27
         '
@@ -325,7 +325,7 @@ Partial Class AdrDetailsPersonalZeiten
         Me.btnNeuArbeit.Size = New System.Drawing.Size(90, 23)
         Me.btnNeuArbeit.Text = "Arbeitszeit"
         Me.btnNeuArbeit.ToolTipText = "Arbeitszeit anlegen"
-        Me.btnNeuArbeit.BelletraImageKey = "plus"
+        Me.btnNeuArbeit.EvrovanImageKey = "plus"
         '
         'btnNeuPause
         '
@@ -334,7 +334,7 @@ Partial Class AdrDetailsPersonalZeiten
         Me.btnNeuPause.Name = "btnNeuPause"
         Me.btnNeuPause.Size = New System.Drawing.Size(66, 23)
         Me.btnNeuPause.Text = "Pause"
-        Me.btnNeuPause.BelletraImageKey = "Pause"
+        Me.btnNeuPause.EvrovanImageKey = "Pause"
         '
         'btnZeitLoeschen
         '
@@ -344,7 +344,7 @@ Partial Class AdrDetailsPersonalZeiten
         Me.btnZeitLoeschen.Size = New System.Drawing.Size(112, 23)
         Me.btnZeitLoeschen.Text = "Zeiten löschen"
         Me.btnZeitLoeschen.ToolTipText = "Zeiten löschen"
-        Me.btnZeitLoeschen.BelletraImageKey = "minus"
+        Me.btnZeitLoeschen.EvrovanImageKey = "minus"
         '
         'btnPwAendern
         '
@@ -354,7 +354,7 @@ Partial Class AdrDetailsPersonalZeiten
         Me.btnPwAendern.Size = New System.Drawing.Size(93, 23)
         Me.btnPwAendern.Text = "PW ändern"
         Me.btnPwAendern.ToolTipText = "Zeiten löschen"
-        Me.btnPwAendern.BelletraImageKey = "schlüssel"
+        Me.btnPwAendern.EvrovanImageKey = "schlüssel"
         '
         'cmdVorschau
         '
@@ -363,7 +363,7 @@ Partial Class AdrDetailsPersonalZeiten
         Me.cmdVorschau.Name = "cmdVorschau"
         Me.cmdVorschau.Size = New System.Drawing.Size(83, 23)
         Me.cmdVorschau.Text = "Vorschau"
-        Me.cmdVorschau.BelletraImageKey = "vorschau"
+        Me.cmdVorschau.EvrovanImageKey = "vorschau"
         '
         'cmdDrucken
         '
@@ -372,7 +372,7 @@ Partial Class AdrDetailsPersonalZeiten
         Me.cmdDrucken.Name = "cmdDrucken"
         Me.cmdDrucken.Size = New System.Drawing.Size(79, 23)
         Me.cmdDrucken.Text = "Drucken"
-        Me.cmdDrucken.BelletraImageKey = "Drucken"
+        Me.cmdDrucken.EvrovanImageKey = "Drucken"
         '
         'cmdExport
         '
@@ -381,7 +381,7 @@ Partial Class AdrDetailsPersonalZeiten
         Me.cmdExport.Name = "cmdExport"
         Me.cmdExport.Size = New System.Drawing.Size(69, 23)
         Me.cmdExport.Text = "Export"
-        Me.cmdExport.BelletraImageKey = "Excel"
+        Me.cmdExport.EvrovanImageKey = "Excel"
         '
         'GroupBox1
         '
@@ -448,16 +448,16 @@ Partial Class AdrDetailsPersonalZeiten
         Me.txtDurchJahr.TabIndex = 68
         Me.txtDurchJahr.Text = "0.00"
         Me.txtDurchJahr.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtDurchJahr.BelletraDataBoundProzentBox = False
-        Me.txtDurchJahr.BelletraFormatEnabled = False
-        Me.txtDurchJahr.BelletraFormatString = "#,##0.00"
-        Me.txtDurchJahr.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraNummer
-        Me.txtDurchJahr.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtDurchJahr.BelletraOnFocusTextSelected = False
-        Me.txtDurchJahr.BelletraProzentAusgabeAktivieren = False
-        Me.txtDurchJahr.BelletraProzentText = "0,00000"
-        Me.txtDurchJahr.BelletraSetDefaultValue = True
-        Me.txtDurchJahr.BelletraWinContextMenuEnabled = True
+        Me.txtDurchJahr.EvrovanDataBoundProzentBox = False
+        Me.txtDurchJahr.EvrovanFormatEnabled = False
+        Me.txtDurchJahr.EvrovanFormatString = "#,##0.00"
+        Me.txtDurchJahr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtDurchJahr.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtDurchJahr.EvrovanOnFocusTextSelected = False
+        Me.txtDurchJahr.EvrovanProzentAusgabeAktivieren = False
+        Me.txtDurchJahr.EvrovanProzentText = "0,00000"
+        Me.txtDurchJahr.EvrovanSetDefaultValue = True
+        Me.txtDurchJahr.EvrovanWinContextMenuEnabled = True
         '
         'Label17
         '
@@ -485,16 +485,16 @@ Partial Class AdrDetailsPersonalZeiten
         Me.txtDurchMonat.TabIndex = 65
         Me.txtDurchMonat.Text = "0.00"
         Me.txtDurchMonat.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtDurchMonat.BelletraDataBoundProzentBox = False
-        Me.txtDurchMonat.BelletraFormatEnabled = False
-        Me.txtDurchMonat.BelletraFormatString = "#,##0.00"
-        Me.txtDurchMonat.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraNummer
-        Me.txtDurchMonat.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtDurchMonat.BelletraOnFocusTextSelected = False
-        Me.txtDurchMonat.BelletraProzentAusgabeAktivieren = False
-        Me.txtDurchMonat.BelletraProzentText = "0,00000"
-        Me.txtDurchMonat.BelletraSetDefaultValue = True
-        Me.txtDurchMonat.BelletraWinContextMenuEnabled = True
+        Me.txtDurchMonat.EvrovanDataBoundProzentBox = False
+        Me.txtDurchMonat.EvrovanFormatEnabled = False
+        Me.txtDurchMonat.EvrovanFormatString = "#,##0.00"
+        Me.txtDurchMonat.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtDurchMonat.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtDurchMonat.EvrovanOnFocusTextSelected = False
+        Me.txtDurchMonat.EvrovanProzentAusgabeAktivieren = False
+        Me.txtDurchMonat.EvrovanProzentText = "0,00000"
+        Me.txtDurchMonat.EvrovanSetDefaultValue = True
+        Me.txtDurchMonat.EvrovanWinContextMenuEnabled = True
         '
         'Label20
         '
@@ -530,16 +530,16 @@ Partial Class AdrDetailsPersonalZeiten
         Me.txtVorJahr.TabIndex = 58
         Me.txtVorJahr.Text = "0.00"
         Me.txtVorJahr.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtVorJahr.BelletraDataBoundProzentBox = False
-        Me.txtVorJahr.BelletraFormatEnabled = False
-        Me.txtVorJahr.BelletraFormatString = "#,##0.00"
-        Me.txtVorJahr.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraNummer
-        Me.txtVorJahr.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVorJahr.BelletraOnFocusTextSelected = False
-        Me.txtVorJahr.BelletraProzentAusgabeAktivieren = False
-        Me.txtVorJahr.BelletraProzentText = "0,00000"
-        Me.txtVorJahr.BelletraSetDefaultValue = True
-        Me.txtVorJahr.BelletraWinContextMenuEnabled = True
+        Me.txtVorJahr.EvrovanDataBoundProzentBox = False
+        Me.txtVorJahr.EvrovanFormatEnabled = False
+        Me.txtVorJahr.EvrovanFormatString = "#,##0.00"
+        Me.txtVorJahr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtVorJahr.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVorJahr.EvrovanOnFocusTextSelected = False
+        Me.txtVorJahr.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVorJahr.EvrovanProzentText = "0,00000"
+        Me.txtVorJahr.EvrovanSetDefaultValue = True
+        Me.txtVorJahr.EvrovanWinContextMenuEnabled = True
         '
         'txtDurchWoche
         '
@@ -551,16 +551,16 @@ Partial Class AdrDetailsPersonalZeiten
         Me.txtDurchWoche.TabIndex = 61
         Me.txtDurchWoche.Text = "0.00"
         Me.txtDurchWoche.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtDurchWoche.BelletraDataBoundProzentBox = False
-        Me.txtDurchWoche.BelletraFormatEnabled = False
-        Me.txtDurchWoche.BelletraFormatString = "#,##0.00"
-        Me.txtDurchWoche.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraNummer
-        Me.txtDurchWoche.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtDurchWoche.BelletraOnFocusTextSelected = False
-        Me.txtDurchWoche.BelletraProzentAusgabeAktivieren = False
-        Me.txtDurchWoche.BelletraProzentText = "0,00000"
-        Me.txtDurchWoche.BelletraSetDefaultValue = True
-        Me.txtDurchWoche.BelletraWinContextMenuEnabled = True
+        Me.txtDurchWoche.EvrovanDataBoundProzentBox = False
+        Me.txtDurchWoche.EvrovanFormatEnabled = False
+        Me.txtDurchWoche.EvrovanFormatString = "#,##0.00"
+        Me.txtDurchWoche.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtDurchWoche.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtDurchWoche.EvrovanOnFocusTextSelected = False
+        Me.txtDurchWoche.EvrovanProzentAusgabeAktivieren = False
+        Me.txtDurchWoche.EvrovanProzentText = "0,00000"
+        Me.txtDurchWoche.EvrovanSetDefaultValue = True
+        Me.txtDurchWoche.EvrovanWinContextMenuEnabled = True
         '
         'Label16
         '
@@ -588,16 +588,16 @@ Partial Class AdrDetailsPersonalZeiten
         Me.txtVorMonat.TabIndex = 55
         Me.txtVorMonat.Text = "0.00"
         Me.txtVorMonat.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtVorMonat.BelletraDataBoundProzentBox = False
-        Me.txtVorMonat.BelletraFormatEnabled = False
-        Me.txtVorMonat.BelletraFormatString = "#,##0.00"
-        Me.txtVorMonat.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraNummer
-        Me.txtVorMonat.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVorMonat.BelletraOnFocusTextSelected = False
-        Me.txtVorMonat.BelletraProzentAusgabeAktivieren = False
-        Me.txtVorMonat.BelletraProzentText = "0,00000"
-        Me.txtVorMonat.BelletraSetDefaultValue = True
-        Me.txtVorMonat.BelletraWinContextMenuEnabled = True
+        Me.txtVorMonat.EvrovanDataBoundProzentBox = False
+        Me.txtVorMonat.EvrovanFormatEnabled = False
+        Me.txtVorMonat.EvrovanFormatString = "#,##0.00"
+        Me.txtVorMonat.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtVorMonat.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVorMonat.EvrovanOnFocusTextSelected = False
+        Me.txtVorMonat.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVorMonat.EvrovanProzentText = "0,00000"
+        Me.txtVorMonat.EvrovanSetDefaultValue = True
+        Me.txtVorMonat.EvrovanWinContextMenuEnabled = True
         '
         'Label14
         '
@@ -625,16 +625,16 @@ Partial Class AdrDetailsPersonalZeiten
         Me.txtVorWoche.TabIndex = 52
         Me.txtVorWoche.Text = "0.00"
         Me.txtVorWoche.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtVorWoche.BelletraDataBoundProzentBox = False
-        Me.txtVorWoche.BelletraFormatEnabled = False
-        Me.txtVorWoche.BelletraFormatString = "#,##0.00"
-        Me.txtVorWoche.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraNummer
-        Me.txtVorWoche.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVorWoche.BelletraOnFocusTextSelected = False
-        Me.txtVorWoche.BelletraProzentAusgabeAktivieren = False
-        Me.txtVorWoche.BelletraProzentText = "0,00000"
-        Me.txtVorWoche.BelletraSetDefaultValue = True
-        Me.txtVorWoche.BelletraWinContextMenuEnabled = True
+        Me.txtVorWoche.EvrovanDataBoundProzentBox = False
+        Me.txtVorWoche.EvrovanFormatEnabled = False
+        Me.txtVorWoche.EvrovanFormatString = "#,##0.00"
+        Me.txtVorWoche.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtVorWoche.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVorWoche.EvrovanOnFocusTextSelected = False
+        Me.txtVorWoche.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVorWoche.EvrovanProzentText = "0,00000"
+        Me.txtVorWoche.EvrovanSetDefaultValue = True
+        Me.txtVorWoche.EvrovanWinContextMenuEnabled = True
         '
         'Label12
         '
@@ -662,16 +662,16 @@ Partial Class AdrDetailsPersonalZeiten
         Me.txtAktJahr.TabIndex = 49
         Me.txtAktJahr.Text = "0.00"
         Me.txtAktJahr.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtAktJahr.BelletraDataBoundProzentBox = False
-        Me.txtAktJahr.BelletraFormatEnabled = False
-        Me.txtAktJahr.BelletraFormatString = "#,##0.00"
-        Me.txtAktJahr.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraNummer
-        Me.txtAktJahr.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtAktJahr.BelletraOnFocusTextSelected = False
-        Me.txtAktJahr.BelletraProzentAusgabeAktivieren = False
-        Me.txtAktJahr.BelletraProzentText = "0,00000"
-        Me.txtAktJahr.BelletraSetDefaultValue = True
-        Me.txtAktJahr.BelletraWinContextMenuEnabled = True
+        Me.txtAktJahr.EvrovanDataBoundProzentBox = False
+        Me.txtAktJahr.EvrovanFormatEnabled = False
+        Me.txtAktJahr.EvrovanFormatString = "#,##0.00"
+        Me.txtAktJahr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtAktJahr.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtAktJahr.EvrovanOnFocusTextSelected = False
+        Me.txtAktJahr.EvrovanProzentAusgabeAktivieren = False
+        Me.txtAktJahr.EvrovanProzentText = "0,00000"
+        Me.txtAktJahr.EvrovanSetDefaultValue = True
+        Me.txtAktJahr.EvrovanWinContextMenuEnabled = True
         '
         'Label10
         '
@@ -707,16 +707,16 @@ Partial Class AdrDetailsPersonalZeiten
         Me.txtAktMonat.TabIndex = 39
         Me.txtAktMonat.Text = "0,00"
         Me.txtAktMonat.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtAktMonat.BelletraDataBoundProzentBox = False
-        Me.txtAktMonat.BelletraFormatEnabled = True
-        Me.txtAktMonat.BelletraFormatString = "#,##0.00"
-        Me.txtAktMonat.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraNummer
-        Me.txtAktMonat.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtAktMonat.BelletraOnFocusTextSelected = False
-        Me.txtAktMonat.BelletraProzentAusgabeAktivieren = True
-        Me.txtAktMonat.BelletraProzentText = "0,00000"
-        Me.txtAktMonat.BelletraSetDefaultValue = True
-        Me.txtAktMonat.BelletraWinContextMenuEnabled = True
+        Me.txtAktMonat.EvrovanDataBoundProzentBox = False
+        Me.txtAktMonat.EvrovanFormatEnabled = True
+        Me.txtAktMonat.EvrovanFormatString = "#,##0.00"
+        Me.txtAktMonat.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtAktMonat.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtAktMonat.EvrovanOnFocusTextSelected = False
+        Me.txtAktMonat.EvrovanProzentAusgabeAktivieren = True
+        Me.txtAktMonat.EvrovanProzentText = "0,00000"
+        Me.txtAktMonat.EvrovanSetDefaultValue = True
+        Me.txtAktMonat.EvrovanWinContextMenuEnabled = True
         '
         'txtAktWoche
         '
@@ -728,16 +728,16 @@ Partial Class AdrDetailsPersonalZeiten
         Me.txtAktWoche.TabIndex = 38
         Me.txtAktWoche.Text = "0.00"
         Me.txtAktWoche.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtAktWoche.BelletraDataBoundProzentBox = False
-        Me.txtAktWoche.BelletraFormatEnabled = False
-        Me.txtAktWoche.BelletraFormatString = "#,##0.00"
-        Me.txtAktWoche.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraNummer
-        Me.txtAktWoche.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtAktWoche.BelletraOnFocusTextSelected = False
-        Me.txtAktWoche.BelletraProzentAusgabeAktivieren = False
-        Me.txtAktWoche.BelletraProzentText = "0,00000"
-        Me.txtAktWoche.BelletraSetDefaultValue = True
-        Me.txtAktWoche.BelletraWinContextMenuEnabled = True
+        Me.txtAktWoche.EvrovanDataBoundProzentBox = False
+        Me.txtAktWoche.EvrovanFormatEnabled = False
+        Me.txtAktWoche.EvrovanFormatString = "#,##0.00"
+        Me.txtAktWoche.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtAktWoche.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtAktWoche.EvrovanOnFocusTextSelected = False
+        Me.txtAktWoche.EvrovanProzentAusgabeAktivieren = False
+        Me.txtAktWoche.EvrovanProzentText = "0,00000"
+        Me.txtAktWoche.EvrovanSetDefaultValue = True
+        Me.txtAktWoche.EvrovanWinContextMenuEnabled = True
         '
         'Label7
         '
@@ -780,16 +780,16 @@ Partial Class AdrDetailsPersonalZeiten
         Me.txtZeitMonat.TabIndex = 49
         Me.txtZeitMonat.Text = "0.00"
         Me.txtZeitMonat.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtZeitMonat.BelletraDataBoundProzentBox = False
-        Me.txtZeitMonat.BelletraFormatEnabled = True
-        Me.txtZeitMonat.BelletraFormatString = ""
-        Me.txtZeitMonat.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraNummer
-        Me.txtZeitMonat.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtZeitMonat.BelletraOnFocusTextSelected = True
-        Me.txtZeitMonat.BelletraProzentAusgabeAktivieren = False
-        Me.txtZeitMonat.BelletraProzentText = "0,00000"
-        Me.txtZeitMonat.BelletraSetDefaultValue = True
-        Me.txtZeitMonat.BelletraWinContextMenuEnabled = True
+        Me.txtZeitMonat.EvrovanDataBoundProzentBox = False
+        Me.txtZeitMonat.EvrovanFormatEnabled = True
+        Me.txtZeitMonat.EvrovanFormatString = ""
+        Me.txtZeitMonat.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtZeitMonat.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtZeitMonat.EvrovanOnFocusTextSelected = True
+        Me.txtZeitMonat.EvrovanProzentAusgabeAktivieren = False
+        Me.txtZeitMonat.EvrovanProzentText = "0,00000"
+        Me.txtZeitMonat.EvrovanSetDefaultValue = True
+        Me.txtZeitMonat.EvrovanWinContextMenuEnabled = True
         '
         'Label3
         '
@@ -815,16 +815,16 @@ Partial Class AdrDetailsPersonalZeiten
         Me.txtZeitWoche.TabIndex = 38
         Me.txtZeitWoche.Text = "0.00"
         Me.txtZeitWoche.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtZeitWoche.BelletraDataBoundProzentBox = False
-        Me.txtZeitWoche.BelletraFormatEnabled = True
-        Me.txtZeitWoche.BelletraFormatString = ""
-        Me.txtZeitWoche.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.BelletraNummer
-        Me.txtZeitWoche.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtZeitWoche.BelletraOnFocusTextSelected = True
-        Me.txtZeitWoche.BelletraProzentAusgabeAktivieren = False
-        Me.txtZeitWoche.BelletraProzentText = "0,00000"
-        Me.txtZeitWoche.BelletraSetDefaultValue = True
-        Me.txtZeitWoche.BelletraWinContextMenuEnabled = True
+        Me.txtZeitWoche.EvrovanDataBoundProzentBox = False
+        Me.txtZeitWoche.EvrovanFormatEnabled = True
+        Me.txtZeitWoche.EvrovanFormatString = ""
+        Me.txtZeitWoche.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtZeitWoche.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtZeitWoche.EvrovanOnFocusTextSelected = True
+        Me.txtZeitWoche.EvrovanProzentAusgabeAktivieren = False
+        Me.txtZeitWoche.EvrovanProzentText = "0,00000"
+        Me.txtZeitWoche.EvrovanSetDefaultValue = True
+        Me.txtZeitWoche.EvrovanWinContextMenuEnabled = True
         '
         'Label1
         '
@@ -864,9 +864,9 @@ Partial Class AdrDetailsPersonalZeiten
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Klein
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'btnPrev
         '
@@ -890,9 +890,9 @@ Partial Class AdrDetailsPersonalZeiten
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Klein
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'btnEnabledStatus
         '
@@ -1015,10 +1015,10 @@ Partial Class AdrDetailsPersonalZeiten
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Margin = New System.Windows.Forms.Padding(6, 8, 6, 8)
         Me.Name = "AdrDetailsPersonalZeiten"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = -52
-        Me.BelletraFormControlsEnabledSetzen = True
-        Me.BelletraFormTabWithEnterEnabled = True
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = -52
+        Me.EvrovanFormControlsEnabledSetzen = True
+        Me.EvrovanFormTabWithEnterEnabled = True
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox3.ResumeLayout(False)
         Me.GroupBox3.PerformLayout()
@@ -1038,42 +1038,42 @@ Partial Class AdrDetailsPersonalZeiten
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents bsPersonalZeiten As System.Windows.Forms.BindingSource
-    Friend WithEvents btnNext As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnPrev As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
     Friend WithEvents btnEnabledStatus As System.Windows.Forms.Button
     Friend WithEvents grpNeu As System.Windows.Forms.GroupBox
-    Friend WithEvents txtZeitWoche As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtZeitWoche As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents lblDurchWoche As System.Windows.Forms.Label
     Friend WithEvents Label15 As System.Windows.Forms.Label
-    Friend WithEvents txtVorJahr As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtDurchWoche As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtVorJahr As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtDurchWoche As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label16 As System.Windows.Forms.Label
     Friend WithEvents Label13 As System.Windows.Forms.Label
-    Friend WithEvents txtVorMonat As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtVorMonat As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents Label11 As System.Windows.Forms.Label
-    Friend WithEvents txtVorWoche As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtVorWoche As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents Label9 As System.Windows.Forms.Label
-    Friend WithEvents txtAktJahr As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtAktJahr As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents txtAktMonat As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtAktWoche As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtAktMonat As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtAktWoche As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label22 As System.Windows.Forms.Label
     Friend WithEvents Label23 As System.Windows.Forms.Label
-    Friend WithEvents txtDurchJahr As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtDurchJahr As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents Label21 As System.Windows.Forms.Label
-    Friend WithEvents txtDurchMonat As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtDurchMonat As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label20 As System.Windows.Forms.Label
     Friend WithEvents grpGebuchteZeiten As System.Windows.Forms.GroupBox
     Friend WithEvents Label24 As System.Windows.Forms.Label
@@ -1081,24 +1081,24 @@ Partial Class AdrDetailsPersonalZeiten
     Friend WithEvents Label19 As System.Windows.Forms.Label
     Friend WithEvents Von_Zeiten As System.Windows.Forms.DateTimePicker
     Friend WithEvents grdZeiten As System.Windows.Forms.DataGridView
-    Friend WithEvents bNavPersonalZeiten As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents bNavPersonalZeiten As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents btnNeuPause As Belletra.Basis.Controls.BelletraSmallToolStripButton
-    Friend WithEvents cmdVorschau As Belletra.Basis.Controls.BelletraSmallToolStripButton
-    Friend WithEvents cmdDrucken As Belletra.Basis.Controls.BelletraSmallToolStripButton
-    Friend WithEvents cmdExport As Belletra.Basis.Controls.BelletraSmallToolStripButton
-    Friend WithEvents btnZeitLoeschen As Belletra.Basis.Controls.BelletraSmallToolStripButton
-    Friend WithEvents btnNeuArbeit As Belletra.Basis.Controls.BelletraSmallToolStripButton
-    Friend WithEvents txtZeitMonat As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents btnNeuPause As Quatero.Controls.EvrovanSmallToolStripButton
+    Friend WithEvents cmdVorschau As Quatero.Controls.EvrovanSmallToolStripButton
+    Friend WithEvents cmdDrucken As Quatero.Controls.EvrovanSmallToolStripButton
+    Friend WithEvents cmdExport As Quatero.Controls.EvrovanSmallToolStripButton
+    Friend WithEvents btnZeitLoeschen As Quatero.Controls.EvrovanSmallToolStripButton
+    Friend WithEvents btnNeuArbeit As Quatero.Controls.EvrovanSmallToolStripButton
+    Friend WithEvents txtZeitMonat As Quatero.Controls.EvrovanTextBox
     Friend WithEvents GroupBox3 As GroupBox
-    Friend WithEvents txtBonusZeit_Abends As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtBonusZeit_Abends As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label25 As Label
     Friend WithEvents Label26 As Label
-    Friend WithEvents txtBonusZeit_Morgens As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtBonusZeit_Morgens As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label27 As Label
     Friend WithEvents Label28 As Label
-    Friend WithEvents btnPwAendern As Belletra.Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents btnPwAendern As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents clm_BuchungsDatum As DataGridViewTextBoxColumn
     Friend WithEvents clm_cmb_ZeitArt As DataGridViewComboBoxColumn
     Friend WithEvents clm_cmbArt As DataGridViewComboBoxColumn

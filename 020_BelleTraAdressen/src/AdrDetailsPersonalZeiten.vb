@@ -1,14 +1,14 @@
 Imports lorreZo
-Imports BelleTra.Basis
-Imports BelleTra.Basis.Datenbank
-Imports BelleTra.Basis.Datentypen
-Imports BelleTra.Basis.Forms
-Imports BelleTra.Basis.App
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.App
 Imports BelleTra.Basis.Variables
 Imports BelleTra.Adressen.Allgemein
 
 Public Class AdrDetailsPersonalZeiten
-    Inherits BelletraForm
+    Inherits EvrovanForm
     Implements IAdrDetailForm
     Private m_Adresse As Adresse
     Private m_MainForm As AdrMain
@@ -22,13 +22,13 @@ Public Class AdrDetailsPersonalZeiten
 
         ' The Enabled state of these controls is set in setEnabeled or left alone, not by the base
         ' form's automatic enabling.
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Bis_Zeiten)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Von_Zeiten)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(grdZeiten)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txtZeitMonat)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txtZeitWoche)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Bis_Zeiten)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Von_Zeiten)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(grdZeiten)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txtZeitMonat)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txtZeitWoche)
     End Sub
 
     Private Sub AdrDetailsReservierungen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -153,8 +153,8 @@ Public Class AdrDetailsPersonalZeiten
                 cmbBoxenStetzen()
                 grdZeiten.Enabled = True
 
-                BelletraFormControlsEnabledSetzen = True
-                BelletraForm_SetControlEnabled()
+                EvrovanFormControlsEnabledSetzen = True
+                EvrovanForm_SetControlEnabled()
             End If
         End If
 
@@ -221,7 +221,7 @@ Public Class AdrDetailsPersonalZeiten
         ' An empty stored password grants access without a prompt.
         If UtilString.IsStringLeer(strPasswort) Then Return True
 
-        Dim strNeuePwEingabe As String = BelletraEingabeBox.ShowPasswordEingabe("Passwort", "Personal Passwort erforderlich", "")
+        Dim strNeuePwEingabe As String = EvrovanEingabeBox.ShowPasswordEingabe("Passwort", "Personal Passwort erforderlich", "")
         If strPasswort = strNeuePwEingabe Then Return True Else Return False
     End Function
 
@@ -240,7 +240,7 @@ Public Class AdrDetailsPersonalZeiten
             grdZeitenSetzen()
             StatistikRechnen()
         Else
-            BelletraMsgBox.Show("Das Passwort für die Personaldaten ist leider falsch", BelletraMsgBoxStyle.Ok)
+            EvrovanMsgBox.Show("Das Passwort für die Personaldaten ist leider falsch", EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
         setEnabeled()
     End Sub
@@ -356,7 +356,7 @@ Public Class AdrDetailsPersonalZeiten
             Exit Sub
         End If
 
-        If BelletraMsgBox.Show("Soll die gebuchte Zeit am " & grdZeiten.Rows(grdZeiten.CurrentRow.Index).Cells("clm_BuchungsDatum").Value & " wirklich gelöscht werden?", BelletraMsgBoxStyle.Question, "Zeit löschen", "Zeit nicht löschen") = BelletraMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Soll die gebuchte Zeit am " & grdZeiten.Rows(grdZeiten.CurrentRow.Index).Cells("clm_BuchungsDatum").Value & " wirklich gelöscht werden?", EvrovanMsgBoxStyle.PictureInformation, "Zeit löschen", "Zeit nicht löschen") = EvrovanMsgBoxResult.EvrovanYes Then
             ' The row is deleted directly in the database. The reload that follows replaces
             ' m_SqlReZeiten with a fresh table.
             SQLConnect.RunSql("DELETE FROM Adressen_Personal_Zeiten WHERE ID = " & grdZeiten.Rows(grdZeiten.CurrentRow.Index).Cells("clmID").Value, True, True, 30)
@@ -478,8 +478,8 @@ Public Class AdrDetailsPersonalZeiten
                 End With
             Catch ex As Exception
                 schreibeErgebnis = False
-                BelletraMsgBox.Show("Fehler beim Schreiben der csv. Export nicht erfolgreich",
-                                   BelletraMsgBoxStyle.Ok,
+                EvrovanMsgBox.Show("Fehler beim Schreiben der csv. Export nicht erfolgreich",
+                                   EvrovanMsgBoxStyle.ButtonOKOnly,
                                    "Personalzeiten")
             Finally
                 ' The writer is closed whether or not writing failed.
@@ -487,16 +487,16 @@ Public Class AdrDetailsPersonalZeiten
             End Try
 
             If schreibeErgebnis Then
-                Dim ergDatei As BelletraMsgBoxResult = BelletraMsgBox.Show(
+                Dim ergDatei As EvrovanMsgBoxResult = EvrovanMsgBox.Show(
                     String.Format("CSV-Export erfolgreich{0} Die Datei im Exploere anzeigen?", vbNewLine),
-                    BelletraMsgBoxStyle.Information Or BelletraMsgBoxStyle.YesNo,
+                    EvrovanMsgBoxStyle.PictureInformation Or EvrovanMsgBoxStyle.ButtonYesNo,
                     "Personalzeiten")
 
                 ' This is reached only after a successful write, so strDateiname is set.
                 Dim verzeichnisname As String = System.IO.Path.GetDirectoryName(strDateiname)
                 Dim dateiname As String = System.IO.Path.GetFileName(strDateiname)
 
-                If ergDatei = BelletraMsgBoxResult.Yes AndAlso Not String.IsNullOrWhiteSpace(strDateiname) Then
+                If ergDatei = EvrovanMsgBoxResult.EvrovanYes AndAlso Not String.IsNullOrWhiteSpace(strDateiname) Then
                     UtilFile.OpenFolderInExplorer(verzeichnisname, dateiname)
                 End If
 
@@ -506,7 +506,7 @@ Public Class AdrDetailsPersonalZeiten
     End Sub
 
     Private Sub FrageUebergebenSetzen()
-        If BelletraMsgBox.Show("Zeiten auf ""übergeben"" setzen?", BelletraMsgBoxStyle.Question, "Ja", "Nein", "AdrDetailsPersonalZeiten", "uebergeben setzen", "Personalzeiten") = BelletraMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Zeiten auf ""übergeben"" setzen?", EvrovanMsgBoxStyle.PictureInformation, "Ja", "Nein", "AdrDetailsPersonalZeiten", "uebergeben setzen", "Personalzeiten") = EvrovanMsgBoxResult.EvrovanYes Then
             uebergebenSetzen()
         End If
     End Sub
@@ -624,27 +624,27 @@ Public Class AdrDetailsPersonalZeiten
     End Sub
 
     Private Sub btnPwAendern_Click(sender As Object, e As EventArgs) Handles btnPwAendern.Click
-        Dim blnPwAlt As String = BelletraEingabeBox.ShowPasswordEingabe("Bitte geben Sie das bisherige Passwort ein", "Passwort", "")
+        Dim blnPwAlt As String = EvrovanEingabeBox.ShowPasswordEingabe("Bitte geben Sie das bisherige Passwort ein", "Passwort", "")
         ' The old password must match exactly. The new one must be non-empty and typed twice.
         If blnPwAlt = GlobalVar.Zeiterfassung_Passwort Then
-            Dim strNeuerPw As String = BelletraEingabeBox.ShowPasswordEingabe("Bitte geben Sie das neue Passwort ein", "Passwort", "")
+            Dim strNeuerPw As String = EvrovanEingabeBox.ShowPasswordEingabe("Bitte geben Sie das neue Passwort ein", "Passwort", "")
             If strNeuerPw <> "" Then
 
 
-                Dim strNeuerPwWdh As String = BelletraEingabeBox.ShowPasswordEingabe("Bitte wiederholen Sie das neue Passwort.", "Passwort", "")
+                Dim strNeuerPwWdh As String = EvrovanEingabeBox.ShowPasswordEingabe("Bitte wiederholen Sie das neue Passwort.", "Passwort", "")
 
                 If strNeuerPw = strNeuerPwWdh Then
                     GlobalVar.Zeiterfassung_Passwort = strNeuerPw
-                    BelletraMsgBox.Show("Das neue Kennwort wurde gespeichert!", BelletraMsgBoxStyle.Ok)
+                    EvrovanMsgBox.Show("Das neue Kennwort wurde gespeichert!", EvrovanMsgBoxStyle.ButtonOKOnly)
                 Else
-                    BelletraMsgBox.Show("Die Kennwörter stimmen nicht überein!", BelletraMsgBoxStyle.Ok)
+                    EvrovanMsgBox.Show("Die Kennwörter stimmen nicht überein!", EvrovanMsgBoxStyle.ButtonOKOnly)
                 End If
             Else
-                BelletraMsgBox.Show("Das Kennwort darf nicht leer sein!", BelletraMsgBoxStyle.Ok)
+                EvrovanMsgBox.Show("Das Kennwort darf nicht leer sein!", EvrovanMsgBoxStyle.ButtonOKOnly)
             End If
 
         Else
-            BelletraMsgBox.Show("Das Kennwort ist falsch!", BelletraMsgBoxStyle.Ok)
+            EvrovanMsgBox.Show("Das Kennwort ist falsch!", EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
     End Sub
 

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrDetailsSelektion
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -23,40 +23,40 @@ Partial Class AdrDetailsSelektion
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrDetailsSelektion))
         Me.grpSelektion = New System.Windows.Forms.GroupBox()
         Me.Label22 = New System.Windows.Forms.Label()
-        Me.cmbUserdef12 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbUserdef12 = New Quatero.Controls.EvrovanComboBox()
         Me.lblUserdef12 = New System.Windows.Forms.Label()
         Me.Label20 = New System.Windows.Forms.Label()
-        Me.cmbUserdef11 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbUserdef11 = New Quatero.Controls.EvrovanComboBox()
         Me.lblUserdef11 = New System.Windows.Forms.Label()
         Me.Label18 = New System.Windows.Forms.Label()
-        Me.cmbUserdef10 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbUserdef10 = New Quatero.Controls.EvrovanComboBox()
         Me.lblUserdef10 = New System.Windows.Forms.Label()
         Me.Label16 = New System.Windows.Forms.Label()
-        Me.cmbUserdef9 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbUserdef9 = New Quatero.Controls.EvrovanComboBox()
         Me.lblUserdef9 = New System.Windows.Forms.Label()
         Me.Label14 = New System.Windows.Forms.Label()
-        Me.cmbUserdef8 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbUserdef8 = New Quatero.Controls.EvrovanComboBox()
         Me.lblUserdef8 = New System.Windows.Forms.Label()
         Me.Label12 = New System.Windows.Forms.Label()
-        Me.cmbUserdef7 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbUserdef7 = New Quatero.Controls.EvrovanComboBox()
         Me.lblUserdef7 = New System.Windows.Forms.Label()
         Me.Label10 = New System.Windows.Forms.Label()
-        Me.cmbUserdef6 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbUserdef6 = New Quatero.Controls.EvrovanComboBox()
         Me.lblUserdef6 = New System.Windows.Forms.Label()
         Me.Label8 = New System.Windows.Forms.Label()
-        Me.cmbUserdef5 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbUserdef5 = New Quatero.Controls.EvrovanComboBox()
         Me.lblUserdef5 = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
-        Me.cmbUserdef4 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbUserdef4 = New Quatero.Controls.EvrovanComboBox()
         Me.lblUserdef4 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.cmbUserdef3 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbUserdef3 = New Quatero.Controls.EvrovanComboBox()
         Me.lblUserdef3 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.cmbUserdef2 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbUserdef2 = New Quatero.Controls.EvrovanComboBox()
         Me.lblUserdef2 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.cmbUserdef1 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbUserdef1 = New Quatero.Controls.EvrovanComboBox()
         Me.lblUserdef1 = New System.Windows.Forms.Label()
         Me.bsSelektion = New System.Windows.Forms.BindingSource(Me.components)
         Me.Label5 = New System.Windows.Forms.Label()
@@ -476,9 +476,9 @@ Partial Class AdrDetailsSelektion
         Me.Controls.Add(Me.grpSelektion)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "AdrDetailsSelektion"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
-        Me.BelletraFormTabWithEnterEnabled = True
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
+        Me.EvrovanFormTabWithEnterEnabled = True
         Me.grpSelektion.ResumeLayout(False)
         Me.grpSelektion.PerformLayout()
         CType(Me.bsSelektion, System.ComponentModel.ISupportInitialize).EndInit()
@@ -488,40 +488,40 @@ Partial Class AdrDetailsSelektion
     Friend WithEvents grpSelektion As System.Windows.Forms.GroupBox
     Friend WithEvents lblUserdef1 As System.Windows.Forms.Label
     Friend WithEvents Label22 As System.Windows.Forms.Label
-    Friend WithEvents cmbUserdef12 As Belletra.Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbUserdef12 As Quatero.Controls.EvrovanComboBox
     Friend WithEvents lblUserdef12 As System.Windows.Forms.Label
     Friend WithEvents Label20 As System.Windows.Forms.Label
-    Friend WithEvents cmbUserdef11 As belleTra.Basis.Controls.BelleTraComboBox
+    Friend WithEvents cmbUserdef11 As Quatero.Controls.EvrovanComboBox
     Friend WithEvents lblUserdef11 As System.Windows.Forms.Label
     Friend WithEvents Label18 As System.Windows.Forms.Label
-    Friend WithEvents cmbUserdef10 As belleTra.Basis.Controls.BelleTraComboBox
+    Friend WithEvents cmbUserdef10 As Quatero.Controls.EvrovanComboBox
     Friend WithEvents lblUserdef10 As System.Windows.Forms.Label
     Friend WithEvents Label16 As System.Windows.Forms.Label
-    Friend WithEvents cmbUserdef9 As belleTra.Basis.Controls.BelleTraComboBox
+    Friend WithEvents cmbUserdef9 As Quatero.Controls.EvrovanComboBox
     Friend WithEvents lblUserdef9 As System.Windows.Forms.Label
     Friend WithEvents Label14 As System.Windows.Forms.Label
-    Friend WithEvents cmbUserdef8 As belleTra.Basis.Controls.BelleTraComboBox
+    Friend WithEvents cmbUserdef8 As Quatero.Controls.EvrovanComboBox
     Friend WithEvents lblUserdef8 As System.Windows.Forms.Label
     Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents cmbUserdef7 As belleTra.Basis.Controls.BelleTraComboBox
+    Friend WithEvents cmbUserdef7 As Quatero.Controls.EvrovanComboBox
     Friend WithEvents lblUserdef7 As System.Windows.Forms.Label
     Friend WithEvents Label10 As System.Windows.Forms.Label
-    Friend WithEvents cmbUserdef6 As belleTra.Basis.Controls.BelleTraComboBox
+    Friend WithEvents cmbUserdef6 As Quatero.Controls.EvrovanComboBox
     Friend WithEvents lblUserdef6 As System.Windows.Forms.Label
     Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents cmbUserdef5 As belleTra.Basis.Controls.BelleTraComboBox
+    Friend WithEvents cmbUserdef5 As Quatero.Controls.EvrovanComboBox
     Friend WithEvents lblUserdef5 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents cmbUserdef4 As belleTra.Basis.Controls.BelleTraComboBox
+    Friend WithEvents cmbUserdef4 As Quatero.Controls.EvrovanComboBox
     Friend WithEvents lblUserdef4 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents cmbUserdef3 As belleTra.Basis.Controls.BelleTraComboBox
+    Friend WithEvents cmbUserdef3 As Quatero.Controls.EvrovanComboBox
     Friend WithEvents lblUserdef3 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents cmbUserdef2 As belleTra.Basis.Controls.BelleTraComboBox
+    Friend WithEvents cmbUserdef2 As Quatero.Controls.EvrovanComboBox
     Friend WithEvents lblUserdef2 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents cmbUserdef1 As belleTra.Basis.Controls.BelleTraComboBox
+    Friend WithEvents cmbUserdef1 As Quatero.Controls.EvrovanComboBox
     Friend WithEvents bsSelektion As System.Windows.Forms.BindingSource
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label

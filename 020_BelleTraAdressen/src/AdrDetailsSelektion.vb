@@ -1,15 +1,15 @@
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Forms
 Imports System.Windows.Forms
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 Imports BelleTra.Adressen.Allgemein
 
 
 Public Class AdrDetailsSelektion
-    Inherits BelletraForm
+    Inherits EvrovanForm
     Implements IAdrDetailForm
     Private m_Adresse As Adresse
     Private m_MainForm As AdrMain
-    Private m_SqlRe As Belletra.Basis.Datenbank.SqlConnectResult
+    Private m_SqlRe As Quatero.Basis.Datenbank.SqlConnectResult
     Private m_UnterGruppe As Integer        '//Wird hier gesetzt, damit die Userdef-Combo richtig gefüllt wird.
     Private m_KopfForm As AdrDetailsKopf
 
@@ -23,11 +23,11 @@ Public Class AdrDetailsSelektion
         End Set
     End Property
 
-    Public Property SqlRe() As Belletra.Basis.Datenbank.SqlConnectResult Implements IAdrDetailForm.SqlRe
+    Public Property SqlRe() As Quatero.Basis.Datenbank.SqlConnectResult Implements IAdrDetailForm.SqlRe
         Get
             Return m_SqlRe
         End Get
-        Set(ByVal value As Belletra.Basis.Datenbank.SqlConnectResult)
+        Set(ByVal value As Quatero.Basis.Datenbank.SqlConnectResult)
             m_SqlRe = value
         End Set
     End Property
@@ -40,18 +40,18 @@ Public Class AdrDetailsSelektion
         MyBase.New()
         InitializeComponent()
 
-        Me.BelletraFormAutoBackColorEnabled = False
+        Me.EvrovanFormAutoBackColorEnabled = False
 
-        Me.BelletraFormControlsEnabledSetzen = True
-        Me.BelletraFormMouseDownEnabled = True
+        Me.EvrovanFormControlsEnabledSetzen = True
+        Me.EvrovanFormMouseDownEnabled = True
         ' A right-click opens the context menu of the address tree.
-        Me.BelletraFormMouseDownOption.MouseDownEvent = New System.Windows.Forms.MouseEventHandler(AddressOf Me.Form_MouseDown)
+        Me.EvrovanFormMouseDownOption.MouseDownEvent = New System.Windows.Forms.MouseEventHandler(AddressOf Me.Form_MouseDown)
         Me.BackColor = Color.Transparent
 
         m_Adresse = nAdresse
         m_MainForm = nMainForm
 
-        Me.m_MainForm.BelletraFormHilfeKontext = Belletra.Basis.FormsCore.BelletraHilfeKontextIDs.ADR_SELEKTION_EIGENSCHAFTEN
+        Me.m_MainForm.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ADR_SELEKTION_EIGENSCHAFTEN
         m_Adresse.Nachlesen()
         m_KopfForm = TryCast(m_MainForm.SubFormHolderKopf.SubForm, AdrDetailsKopf)
         If m_KopfForm IsNot Nothing Then
@@ -121,7 +121,7 @@ Public Class AdrDetailsSelektion
 
         ' The combo is found by its name plus the number. A number with no matching control, or a
         ' renamed control, is skipped without error.
-        Dim cmbTemp As Belletra.Basis.Controls.BelletraComboBox = TryCast(Me.Controls("grpSelektion").Controls("cmbUserdef" & UserdefID), Belletra.Basis.Controls.BelletraComboBox)
+        Dim cmbTemp As Quatero.Controls.EvrovanComboBox = TryCast(Me.Controls("grpSelektion").Controls("cmbUserdef" & UserdefID), Quatero.Controls.EvrovanComboBox)
 
         If cmbTemp IsNot Nothing Then
             cmbTemp.SetDataSourceFast(AdrConnect.SqlConnector.GetData(sql, False))

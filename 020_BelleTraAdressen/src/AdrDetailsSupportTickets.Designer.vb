@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrDetailsSupportTickets
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -32,10 +32,10 @@ Partial Class AdrDetailsSupportTickets
         Me.check_Tickets_angenommene = New System.Windows.Forms.RadioButton()
         Me.check_Tickets_Offene = New System.Windows.Forms.RadioButton()
         Me.check_Tickets_Alle = New System.Windows.Forms.RadioButton()
-        Me.btnNext = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnPrev = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnNext = New Quatero.Controls.EvrovanButton()
+        Me.btnPrev = New Quatero.Controls.EvrovanButton()
         Me.btnEnabledStatus = New System.Windows.Forms.Button()
-        Me.grdTickets = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.grdTickets = New Quatero.Controls.EvrovanDataGridView()
         Me.ID = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Mitarbeiter = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Status = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -46,7 +46,7 @@ Partial Class AdrDetailsSupportTickets
         Me.Beschreibung = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Gelöst = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.Bemerkung = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.bNavTickets = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavTickets = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
@@ -220,9 +220,9 @@ Partial Class AdrDetailsSupportTickets
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'btnPrev
         '
@@ -246,9 +246,9 @@ Partial Class AdrDetailsSupportTickets
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'btnEnabledStatus
         '
@@ -281,10 +281,10 @@ Partial Class AdrDetailsSupportTickets
         Me.grdTickets.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdTickets.Size = New System.Drawing.Size(795, 152)
         Me.grdTickets.TabIndex = 31
-        Me.grdTickets.BelletraDGVColsNotInvisible = Nothing
-        Me.grdTickets.BelletraDGVEditColumns = Nothing
-        Me.grdTickets.BelletraDGVRegistryKey = "ADR_Details_Tickets_KopfDaten1"
-        Me.grdTickets.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.None
+        Me.grdTickets.EvrovanDGVColsNotInvisible = Nothing
+        Me.grdTickets.EvrovanDGVEditColumns = Nothing
+        Me.grdTickets.EvrovanDGVRegistryKey = "ADR_Details_Tickets_KopfDaten1"
+        Me.grdTickets.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         '
         'ID
         '
@@ -391,9 +391,9 @@ Partial Class AdrDetailsSupportTickets
         Me.Controls.Add(Me.GroupBox2)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "AdrDetailsSupportTickets"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = -38
-        Me.BelletraFormTabWithEnterEnabled = True
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = -38
+        Me.EvrovanFormTabWithEnterEnabled = True
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox2.PerformLayout()
         CType(Me.grdTickets, System.ComponentModel.ISupportInitialize).EndInit()
@@ -409,11 +409,11 @@ Partial Class AdrDetailsSupportTickets
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents bsTicketsKopf As System.Windows.Forms.BindingSource
     Friend WithEvents bsTicketsDetails As System.Windows.Forms.BindingSource
-    Friend WithEvents btnNext As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnPrev As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
     Friend WithEvents btnEnabledStatus As System.Windows.Forms.Button
-    Friend WithEvents grdTickets As Belletra.Basis.Controls.BelletraDataGridView
-    Friend WithEvents bNavTickets As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents grdTickets As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bNavTickets As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents Label2 As System.Windows.Forms.Label

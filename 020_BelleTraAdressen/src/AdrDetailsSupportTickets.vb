@@ -2,13 +2,13 @@ Option Explicit On
 
 Imports System.Windows.Forms
 
-Imports BelleTra.Basis.Datentypen
-Imports BelleTra.Basis.Datenbank
-Imports BelleTra.Basis.Datenbank.SQLConnect
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Datenbank.SQLConnect
 
 
 Public Class AdrDetailsSupportTickets
-    Inherits BelleTra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
     Implements IAdrDetailForm
 
 
@@ -36,8 +36,8 @@ Public Class AdrDetailsSupportTickets
         m_Adresse = nAdresse
         m_MainForm = nMainForm
 
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
 
     End Sub
 

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrDetailsTexte
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -22,22 +22,22 @@ Partial Class AdrDetailsTexte
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrDetailsTexte))
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.btnPrev = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnNext = New Belletra.Basis.Controls.BelletraButton()
-        Me.cmbDruckvorlage02 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.cmbDruckvorlage01 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.btnPrev = New Quatero.Controls.EvrovanButton()
+        Me.btnNext = New Quatero.Controls.EvrovanButton()
+        Me.cmbDruckvorlage02 = New Quatero.Controls.EvrovanComboBox()
+        Me.cmbDruckvorlage01 = New Quatero.Controls.EvrovanComboBox()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.btnEnabledStatus = New System.Windows.Forms.Button()
-        Me.txtVortextVorschau = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtVortextVorschau = New Quatero.Controls.EvrovanTextBox()
         Me.txtVortext = New System.Windows.Forms.Label()
-        Me.cmbmcVortext = New Belletra.Basis.Controls.BelletraMCComboBox()
-        Me.txtZahltextVorschau = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.cmbmcVortext = New Quatero.Controls.EvrovanMCComboBox()
+        Me.txtZahltextVorschau = New Quatero.Controls.EvrovanTextBox()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.cmbmcZahltext = New Belletra.Basis.Controls.BelletraMCComboBox()
-        Me.txtSchlusstextVorschau = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.cmbmcZahltext = New Quatero.Controls.EvrovanMCComboBox()
+        Me.txtSchlusstextVorschau = New Quatero.Controls.EvrovanTextBox()
         Me.Label14 = New System.Windows.Forms.Label()
-        Me.cmbmcSchlusstext = New Belletra.Basis.Controls.BelletraMCComboBox()
+        Me.cmbmcSchlusstext = New Quatero.Controls.EvrovanMCComboBox()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.GroupBox2.SuspendLayout()
         Me.SuspendLayout()
@@ -92,9 +92,9 @@ Partial Class AdrDetailsTexte
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Kleinst
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'btnNext
         '
@@ -118,9 +118,9 @@ Partial Class AdrDetailsTexte
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Kleinst
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'cmbDruckvorlage02
         '
@@ -181,16 +181,16 @@ Partial Class AdrDetailsTexte
         Me.txtVortextVorschau.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.txtVortextVorschau.Size = New System.Drawing.Size(594, 74)
         Me.txtVortextVorschau.TabIndex = 3
-        Me.txtVortextVorschau.BelletraDataBoundProzentBox = False
-        Me.txtVortextVorschau.BelletraFormatEnabled = False
-        Me.txtVortextVorschau.BelletraFormatString = "#,##0.00"
-        Me.txtVortextVorschau.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Megerlin
-        Me.txtVortextVorschau.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVortextVorschau.BelletraOnFocusTextSelected = False
-        Me.txtVortextVorschau.BelletraProzentAusgabeAktivieren = False
-        Me.txtVortextVorschau.BelletraProzentText = "0,00000"
-        Me.txtVortextVorschau.BelletraSetDefaultValue = True
-        Me.txtVortextVorschau.BelletraWinContextMenuEnabled = True
+        Me.txtVortextVorschau.EvrovanDataBoundProzentBox = False
+        Me.txtVortextVorschau.EvrovanFormatEnabled = False
+        Me.txtVortextVorschau.EvrovanFormatString = "#,##0.00"
+        Me.txtVortextVorschau.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Megerlin
+        Me.txtVortextVorschau.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVortextVorschau.EvrovanOnFocusTextSelected = False
+        Me.txtVortextVorschau.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVortextVorschau.EvrovanProzentText = "0,00000"
+        Me.txtVortextVorschau.EvrovanSetDefaultValue = True
+        Me.txtVortextVorschau.EvrovanWinContextMenuEnabled = True
         '
         'txtVortext
         '
@@ -206,7 +206,7 @@ Partial Class AdrDetailsTexte
         Me.cmbmcVortext.ArrowBoxColor = System.Drawing.SystemColors.Control
         Me.cmbmcVortext.ArrowColor = System.Drawing.Color.Black
         Me.cmbmcVortext.BindedControl = Nothing
-        Me.cmbmcVortext.BorderStyle = Belletra.Basis.Controls.BelletraMCComboBox.TipiBordi.Nulla
+        Me.cmbmcVortext.BorderStyle = Quatero.Controls.EvrovanMCComboBox.TipiBordi.Nulla
         Me.cmbmcVortext.CharacterCasing = System.Windows.Forms.CharacterCasing.Normal
         Me.cmbmcVortext.ColumnNum = 4
         Me.cmbmcVortext.ColumnWidth = "120; 40;100;120"
@@ -219,12 +219,12 @@ Partial Class AdrDetailsTexte
         Me.cmbmcVortext.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
         Me.cmbmcVortext.DropDownBackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(210, Byte), Integer), CType(CType(238, Byte), Integer))
         Me.cmbmcVortext.DropDownForeColor = System.Drawing.Color.Black
-        Me.cmbmcVortext.DropDownStyle = Belletra.Basis.Controls.BelletraMCComboBox.CustomDropDownStyle.Nulla
+        Me.cmbmcVortext.DropDownStyle = Quatero.Controls.EvrovanMCComboBox.CustomDropDownStyle.Nulla
         Me.cmbmcVortext.DropDownWidth = 390
         Me.cmbmcVortext.GridLineColor = System.Drawing.Color.LightGray
         Me.cmbmcVortext.GridLineHorizontal = True
         Me.cmbmcVortext.GridLineVertical = True
-        Me.cmbmcVortext.LoadingType = Belletra.Basis.Controls.BelletraMCComboBox.CaricamentoCombo.Manuale
+        Me.cmbmcVortext.LoadingType = Quatero.Controls.EvrovanMCComboBox.CaricamentoCombo.Manuale
         Me.cmbmcVortext.Location = New System.Drawing.Point(82, 84)
         Me.cmbmcVortext.ManagingFastMouseMoving = True
         Me.cmbmcVortext.ManagingFastMouseMovingInterval = 30
@@ -245,16 +245,16 @@ Partial Class AdrDetailsTexte
         Me.txtZahltextVorschau.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.txtZahltextVorschau.Size = New System.Drawing.Size(594, 74)
         Me.txtZahltextVorschau.TabIndex = 5
-        Me.txtZahltextVorschau.BelletraDataBoundProzentBox = False
-        Me.txtZahltextVorschau.BelletraFormatEnabled = False
-        Me.txtZahltextVorschau.BelletraFormatString = "#,##0.00"
-        Me.txtZahltextVorschau.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Megerlin
-        Me.txtZahltextVorschau.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtZahltextVorschau.BelletraOnFocusTextSelected = False
-        Me.txtZahltextVorschau.BelletraProzentAusgabeAktivieren = False
-        Me.txtZahltextVorschau.BelletraProzentText = "0,00000"
-        Me.txtZahltextVorschau.BelletraSetDefaultValue = True
-        Me.txtZahltextVorschau.BelletraWinContextMenuEnabled = True
+        Me.txtZahltextVorschau.EvrovanDataBoundProzentBox = False
+        Me.txtZahltextVorschau.EvrovanFormatEnabled = False
+        Me.txtZahltextVorschau.EvrovanFormatString = "#,##0.00"
+        Me.txtZahltextVorschau.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Megerlin
+        Me.txtZahltextVorschau.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtZahltextVorschau.EvrovanOnFocusTextSelected = False
+        Me.txtZahltextVorschau.EvrovanProzentAusgabeAktivieren = False
+        Me.txtZahltextVorschau.EvrovanProzentText = "0,00000"
+        Me.txtZahltextVorschau.EvrovanSetDefaultValue = True
+        Me.txtZahltextVorschau.EvrovanWinContextMenuEnabled = True
         '
         'Label1
         '
@@ -270,7 +270,7 @@ Partial Class AdrDetailsTexte
         Me.cmbmcZahltext.ArrowBoxColor = System.Drawing.SystemColors.Control
         Me.cmbmcZahltext.ArrowColor = System.Drawing.Color.Black
         Me.cmbmcZahltext.BindedControl = Nothing
-        Me.cmbmcZahltext.BorderStyle = Belletra.Basis.Controls.BelletraMCComboBox.TipiBordi.Nulla
+        Me.cmbmcZahltext.BorderStyle = Quatero.Controls.EvrovanMCComboBox.TipiBordi.Nulla
         Me.cmbmcZahltext.CharacterCasing = System.Windows.Forms.CharacterCasing.Normal
         Me.cmbmcZahltext.ColumnNum = 4
         Me.cmbmcZahltext.ColumnWidth = "120; 40;100;120"
@@ -283,12 +283,12 @@ Partial Class AdrDetailsTexte
         Me.cmbmcZahltext.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
         Me.cmbmcZahltext.DropDownBackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(210, Byte), Integer), CType(CType(238, Byte), Integer))
         Me.cmbmcZahltext.DropDownForeColor = System.Drawing.Color.Black
-        Me.cmbmcZahltext.DropDownStyle = Belletra.Basis.Controls.BelletraMCComboBox.CustomDropDownStyle.Nulla
+        Me.cmbmcZahltext.DropDownStyle = Quatero.Controls.EvrovanMCComboBox.CustomDropDownStyle.Nulla
         Me.cmbmcZahltext.DropDownWidth = 390
         Me.cmbmcZahltext.GridLineColor = System.Drawing.Color.LightGray
         Me.cmbmcZahltext.GridLineHorizontal = True
         Me.cmbmcZahltext.GridLineVertical = True
-        Me.cmbmcZahltext.LoadingType = Belletra.Basis.Controls.BelletraMCComboBox.CaricamentoCombo.Manuale
+        Me.cmbmcZahltext.LoadingType = Quatero.Controls.EvrovanMCComboBox.CaricamentoCombo.Manuale
         Me.cmbmcZahltext.Location = New System.Drawing.Point(82, 191)
         Me.cmbmcZahltext.ManagingFastMouseMoving = True
         Me.cmbmcZahltext.ManagingFastMouseMovingInterval = 30
@@ -309,16 +309,16 @@ Partial Class AdrDetailsTexte
         Me.txtSchlusstextVorschau.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.txtSchlusstextVorschau.Size = New System.Drawing.Size(594, 74)
         Me.txtSchlusstextVorschau.TabIndex = 7
-        Me.txtSchlusstextVorschau.BelletraDataBoundProzentBox = False
-        Me.txtSchlusstextVorschau.BelletraFormatEnabled = False
-        Me.txtSchlusstextVorschau.BelletraFormatString = "#,##0.00"
-        Me.txtSchlusstextVorschau.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Megerlin
-        Me.txtSchlusstextVorschau.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtSchlusstextVorschau.BelletraOnFocusTextSelected = False
-        Me.txtSchlusstextVorschau.BelletraProzentAusgabeAktivieren = False
-        Me.txtSchlusstextVorschau.BelletraProzentText = "0,00000"
-        Me.txtSchlusstextVorschau.BelletraSetDefaultValue = True
-        Me.txtSchlusstextVorschau.BelletraWinContextMenuEnabled = True
+        Me.txtSchlusstextVorschau.EvrovanDataBoundProzentBox = False
+        Me.txtSchlusstextVorschau.EvrovanFormatEnabled = False
+        Me.txtSchlusstextVorschau.EvrovanFormatString = "#,##0.00"
+        Me.txtSchlusstextVorschau.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Megerlin
+        Me.txtSchlusstextVorschau.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtSchlusstextVorschau.EvrovanOnFocusTextSelected = False
+        Me.txtSchlusstextVorschau.EvrovanProzentAusgabeAktivieren = False
+        Me.txtSchlusstextVorschau.EvrovanProzentText = "0,00000"
+        Me.txtSchlusstextVorschau.EvrovanSetDefaultValue = True
+        Me.txtSchlusstextVorschau.EvrovanWinContextMenuEnabled = True
         '
         'Label14
         '
@@ -334,7 +334,7 @@ Partial Class AdrDetailsTexte
         Me.cmbmcSchlusstext.ArrowBoxColor = System.Drawing.SystemColors.Control
         Me.cmbmcSchlusstext.ArrowColor = System.Drawing.Color.Black
         Me.cmbmcSchlusstext.BindedControl = Nothing
-        Me.cmbmcSchlusstext.BorderStyle = Belletra.Basis.Controls.BelletraMCComboBox.TipiBordi.Nulla
+        Me.cmbmcSchlusstext.BorderStyle = Quatero.Controls.EvrovanMCComboBox.TipiBordi.Nulla
         Me.cmbmcSchlusstext.CharacterCasing = System.Windows.Forms.CharacterCasing.Normal
         Me.cmbmcSchlusstext.ColumnNum = 4
         Me.cmbmcSchlusstext.ColumnWidth = "120; 40;100;120"
@@ -347,12 +347,12 @@ Partial Class AdrDetailsTexte
         Me.cmbmcSchlusstext.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
         Me.cmbmcSchlusstext.DropDownBackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(210, Byte), Integer), CType(CType(238, Byte), Integer))
         Me.cmbmcSchlusstext.DropDownForeColor = System.Drawing.Color.Black
-        Me.cmbmcSchlusstext.DropDownStyle = Belletra.Basis.Controls.BelletraMCComboBox.CustomDropDownStyle.Nulla
+        Me.cmbmcSchlusstext.DropDownStyle = Quatero.Controls.EvrovanMCComboBox.CustomDropDownStyle.Nulla
         Me.cmbmcSchlusstext.DropDownWidth = 390
         Me.cmbmcSchlusstext.GridLineColor = System.Drawing.Color.LightGray
         Me.cmbmcSchlusstext.GridLineHorizontal = True
         Me.cmbmcSchlusstext.GridLineVertical = True
-        Me.cmbmcSchlusstext.LoadingType = Belletra.Basis.Controls.BelletraMCComboBox.CaricamentoCombo.Manuale
+        Me.cmbmcSchlusstext.LoadingType = Quatero.Controls.EvrovanMCComboBox.CaricamentoCombo.Manuale
         Me.cmbmcSchlusstext.Location = New System.Drawing.Point(82, 298)
         Me.cmbmcSchlusstext.ManagingFastMouseMoving = True
         Me.cmbmcSchlusstext.ManagingFastMouseMovingInterval = 30
@@ -369,9 +369,9 @@ Partial Class AdrDetailsTexte
         Me.Controls.Add(Me.GroupBox2)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "AdrDetailsTexte"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = -95
-        Me.BelletraFormTabWithEnterEnabled = True
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = -95
+        Me.EvrovanFormTabWithEnterEnabled = True
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox2.PerformLayout()
         Me.ResumeLayout(False)
@@ -379,20 +379,20 @@ Partial Class AdrDetailsTexte
     End Sub
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Label14 As System.Windows.Forms.Label
-    Friend WithEvents cmbmcSchlusstext As Belletra.Basis.Controls.BelletraMCComboBox
-    Friend WithEvents txtSchlusstextVorschau As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents btnNext As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnPrev As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents cmbmcSchlusstext As Quatero.Controls.EvrovanMCComboBox
+    Friend WithEvents txtSchlusstextVorschau As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents txtVortextVorschau As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtVortextVorschau As Quatero.Controls.EvrovanTextBox
     Friend WithEvents txtVortext As System.Windows.Forms.Label
-    Friend WithEvents cmbmcVortext As Belletra.Basis.Controls.BelletraMCComboBox
-    Friend WithEvents txtZahltextVorschau As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents cmbmcVortext As Quatero.Controls.EvrovanMCComboBox
+    Friend WithEvents txtZahltextVorschau As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents cmbmcZahltext As Belletra.Basis.Controls.BelletraMCComboBox
+    Friend WithEvents cmbmcZahltext As Quatero.Controls.EvrovanMCComboBox
     Friend WithEvents btnEnabledStatus As System.Windows.Forms.Button
-    Friend WithEvents cmbDruckvorlage02 As Belletra.Basis.Controls.BelletraComboBox
-    Friend WithEvents cmbDruckvorlage01 As Belletra.Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbDruckvorlage02 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbDruckvorlage01 As Quatero.Controls.EvrovanComboBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
 End Class

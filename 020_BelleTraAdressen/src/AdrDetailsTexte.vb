@@ -1,12 +1,12 @@
 Option Explicit On
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Controls
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Controls
+Imports Quatero.Basis.Forms
 Imports BelleTra.Adressen.Allgemein
 
 Public Class AdrDetailsTexte
-    Inherits BelletraForm
+    Inherits EvrovanForm
     Implements IAdrDetailForm
 
     Private m_Adresse As Adresse
@@ -19,22 +19,22 @@ Public Class AdrDetailsTexte
 
         ' This call is required by the designer.
         InitializeComponent()
-        MyBase.BelletraFormAutoBackColorEnabled = False
+        MyBase.EvrovanFormAutoBackColorEnabled = False
 
-        MyBase.BelletraFormControlsEnabledSetzen = True
+        MyBase.EvrovanFormControlsEnabledSetzen = True
         ' The previews and arrow buttons are listed in ControlsDoNotEnabledSetzen, apart from the
         ' other controls of the form.
-        MyBase.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txtVortextVorschau)
-        MyBase.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txtSchlusstextVorschau)
-        MyBase.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txtZahltextVorschau)
-        MyBase.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
-        MyBase.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
-        MyBase.BelletraFormMouseDownEnabled = True
-        MyBase.BelletraFormMouseDownOption.MouseDownEvent = AddressOf Me.Form_MouseDown
+        MyBase.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txtVortextVorschau)
+        MyBase.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txtSchlusstextVorschau)
+        MyBase.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txtZahltextVorschau)
+        MyBase.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
+        MyBase.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
+        MyBase.EvrovanFormMouseDownEnabled = True
+        MyBase.EvrovanFormMouseDownOption.MouseDownEvent = AddressOf Me.Form_MouseDown
         MyBase.BackColor = Color.Transparent
         ' The arrow buttons are left out of moving on with Enter.
-        MyBase.BelletraFormTabWithEnterExcludeControls.Add(btnNext)
-        MyBase.BelletraFormTabWithEnterExcludeControls.Add(btnPrev)
+        MyBase.EvrovanFormTabWithEnterExcludeControls.Add(btnNext)
+        MyBase.EvrovanFormTabWithEnterExcludeControls.Add(btnPrev)
 
         ' Add any initialization after the InitializeComponent() call.
         m_Adresse = nAdresse

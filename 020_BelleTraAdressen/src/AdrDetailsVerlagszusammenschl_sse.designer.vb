@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrDetailsVerlagszusammenschlüsse
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -24,25 +24,25 @@ Partial Class AdrDetailsVerlagszusammenschlüsse
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.grpNeu = New System.Windows.Forms.GroupBox()
-        Me.txtRabatt = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtRabatt = New Quatero.Controls.EvrovanTextBox()
         Me.cmbVerlagsgruppe = New System.Windows.Forms.ComboBox()
-        Me.txtPraefix = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtPraefix = New Quatero.Controls.EvrovanTextBox()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.cmdAdd = New Belletra.Basis.Controls.BelletraButton()
+        Me.cmdAdd = New Quatero.Controls.EvrovanButton()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.btnNext = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnPrev = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnNext = New Quatero.Controls.EvrovanButton()
+        Me.btnPrev = New Quatero.Controls.EvrovanButton()
         Me.btnEnabledStatus = New System.Windows.Forms.Button()
         Me.grdVerlagszusammanschlüsse = New System.Windows.Forms.DataGridView()
         Me.ISBNPräfix = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Verlagszusammenschluss = New System.Windows.Forms.DataGridViewComboBoxColumn()
         Me.Auslieferung = New System.Windows.Forms.DataGridViewComboBoxColumn()
         Me.Rabatt = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.bNavVerlagszusammenschlüsse = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavVerlagszusammenschlüsse = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.cmdLöschen = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
+        Me.cmdLöschen = New Quatero.Controls.EvrovanSmallToolStripButton()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.bsVerlagszusammenschlüsseKopf = New System.Windows.Forms.BindingSource(Me.components)
         Me.GroupBox2.SuspendLayout()
@@ -96,16 +96,16 @@ Partial Class AdrDetailsVerlagszusammenschlüsse
         Me.txtRabatt.TabIndex = 39
         Me.txtRabatt.Text = "0,00"
         Me.txtRabatt.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtRabatt.BelletraDataBoundProzentBox = False
-        Me.txtRabatt.BelletraFormatEnabled = True
-        Me.txtRabatt.BelletraFormatString = "#,##0.00"
-        Me.txtRabatt.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.DoubleValue
-        Me.txtRabatt.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtRabatt.BelletraOnFocusTextSelected = False
-        Me.txtRabatt.BelletraProzentAusgabeAktivieren = True
-        Me.txtRabatt.BelletraProzentText = "0,00000"
-        Me.txtRabatt.BelletraSetDefaultValue = True
-        Me.txtRabatt.BelletraWinContextMenuEnabled = True
+        Me.txtRabatt.EvrovanDataBoundProzentBox = False
+        Me.txtRabatt.EvrovanFormatEnabled = True
+        Me.txtRabatt.EvrovanFormatString = "#,##0.00"
+        Me.txtRabatt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtRabatt.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtRabatt.EvrovanOnFocusTextSelected = False
+        Me.txtRabatt.EvrovanProzentAusgabeAktivieren = True
+        Me.txtRabatt.EvrovanProzentText = "0,00000"
+        Me.txtRabatt.EvrovanSetDefaultValue = True
+        Me.txtRabatt.EvrovanWinContextMenuEnabled = True
         '
         'cmbVerlagsgruppe
         '
@@ -122,16 +122,16 @@ Partial Class AdrDetailsVerlagszusammenschlüsse
         Me.txtPraefix.Name = "txtPraefix"
         Me.txtPraefix.Size = New System.Drawing.Size(445, 20)
         Me.txtPraefix.TabIndex = 38
-        Me.txtPraefix.BelletraDataBoundProzentBox = False
-        Me.txtPraefix.BelletraFormatEnabled = False
-        Me.txtPraefix.BelletraFormatString = "#,##0.00"
-        Me.txtPraefix.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.DoubleValue
-        Me.txtPraefix.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtPraefix.BelletraOnFocusTextSelected = False
-        Me.txtPraefix.BelletraProzentAusgabeAktivieren = False
-        Me.txtPraefix.BelletraProzentText = "0,00000"
-        Me.txtPraefix.BelletraSetDefaultValue = True
-        Me.txtPraefix.BelletraWinContextMenuEnabled = True
+        Me.txtPraefix.EvrovanDataBoundProzentBox = False
+        Me.txtPraefix.EvrovanFormatEnabled = False
+        Me.txtPraefix.EvrovanFormatString = "#,##0.00"
+        Me.txtPraefix.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtPraefix.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtPraefix.EvrovanOnFocusTextSelected = False
+        Me.txtPraefix.EvrovanProzentAusgabeAktivieren = False
+        Me.txtPraefix.EvrovanProzentText = "0,00000"
+        Me.txtPraefix.EvrovanSetDefaultValue = True
+        Me.txtPraefix.EvrovanWinContextMenuEnabled = True
         '
         'Label1
         '
@@ -162,9 +162,9 @@ Partial Class AdrDetailsVerlagszusammenschlüsse
         Me.cmdAdd.Belletra_BorderRadius = 0
         Me.cmdAdd.Belletra_BorderSize = 1
         Me.cmdAdd.Belletra_UseCustomFlatDesign = False
-        Me.cmdAdd.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.cmdAdd.BelletraClickOnEnter = False
-        Me.cmdAdd.BelletraImageKey = "speichern"
+        Me.cmdAdd.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.cmdAdd.EvrovanClickOnEnter = False
+        Me.cmdAdd.EvrovanImageKey = "speichern"
         '
         'Label4
         '
@@ -204,9 +204,9 @@ Partial Class AdrDetailsVerlagszusammenschlüsse
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'btnPrev
         '
@@ -230,9 +230,9 @@ Partial Class AdrDetailsVerlagszusammenschlüsse
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'btnEnabledStatus
         '
@@ -352,7 +352,7 @@ Partial Class AdrDetailsVerlagszusammenschlüsse
         Me.cmdLöschen.Name = "cmdLöschen"
         Me.cmdLöschen.Size = New System.Drawing.Size(241, 23)
         Me.cmdLöschen.Text = "ausgewählte Präfix Zuordnung löschen"
-        Me.cmdLöschen.BelletraImageKey = "minus"
+        Me.cmdLöschen.EvrovanImageKey = "minus"
         '
         'bsVerlagszusammenschlüsseKopf
         '
@@ -365,10 +365,10 @@ Partial Class AdrDetailsVerlagszusammenschlüsse
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Margin = New System.Windows.Forms.Padding(6, 8, 6, 8)
         Me.Name = "AdrDetailsVerlagszusammenschlüsse"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = -52
-        Me.BelletraFormControlsEnabledSetzen = True
-        Me.BelletraFormTabWithEnterEnabled = True
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = -52
+        Me.EvrovanFormControlsEnabledSetzen = True
+        Me.EvrovanFormTabWithEnterEnabled = True
         Me.GroupBox2.ResumeLayout(False)
         Me.grpNeu.ResumeLayout(False)
         Me.grpNeu.PerformLayout()
@@ -383,21 +383,21 @@ Partial Class AdrDetailsVerlagszusammenschlüsse
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents bsVerlagszusammenschlüsseKopf As System.Windows.Forms.BindingSource
-    Friend WithEvents btnNext As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnPrev As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
     Friend WithEvents btnEnabledStatus As System.Windows.Forms.Button
     Friend WithEvents grdVerlagszusammanschlüsse As System.Windows.Forms.DataGridView
-    Friend WithEvents bNavVerlagszusammenschlüsse As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents bNavVerlagszusammenschlüsse As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents cmdLöschen As Belletra.Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents cmdLöschen As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents grpNeu As System.Windows.Forms.GroupBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents cmbVerlagsgruppe As System.Windows.Forms.ComboBox
-    Friend WithEvents txtPraefix As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtPraefix As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents cmdAdd As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents txtRabatt As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents cmdAdd As Quatero.Controls.EvrovanButton
+    Friend WithEvents txtRabatt As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents ISBNPräfix As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Verlagszusammenschluss As System.Windows.Forms.DataGridViewComboBoxColumn

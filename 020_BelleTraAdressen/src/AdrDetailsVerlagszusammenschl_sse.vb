@@ -1,14 +1,14 @@
 Imports BelleTra.Adressen.AdrBaum
 Imports BelleTra.Adressen.Allgemein
 Imports BelleTra.Adressen.Allgemein.AdrConnect
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 Imports BelleTra.Artikel.Daten
 Imports Belletra.Basis.Variablen
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.Datenbank
 
 Public Class AdrDetailsVerlagszusammenschlüsse
-    Inherits BelletraForm
+    Inherits EvrovanForm
     Implements IAdrDetailForm
 
     Sub New(ByVal nAdresse As Adresse, ByVal nMainForm As AdrMain)
@@ -17,8 +17,8 @@ Public Class AdrDetailsVerlagszusammenschlüsse
         m_MainForm = nMainForm
 
         'Steuerung der zu aktivierendne Controls
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnPrev)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnNext)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnPrev)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnNext)
     End Sub
 
     Private m_Adresse As Adresse
@@ -132,8 +132,8 @@ Public Class AdrDetailsVerlagszusammenschlüsse
                             End With
 
                             'Buttonsetzen
-                            Me.BelletraFormControlsEnabledSetzen = True
-                            Me.BelletraForm_SetControlEnabled()
+                            Me.EvrovanFormControlsEnabledSetzen = True
+                            Me.EvrovanForm_SetControlEnabled()
                         End If
 
                     End If
@@ -231,7 +231,7 @@ Public Class AdrDetailsVerlagszusammenschlüsse
 
         ' Delete is disabled when there are no rows, and MultiSelect is off, so SelectedRows(0) is
         ' the single selected assignment.
-        If BelletraMsgBox.Show("Soll der Präfix" & Me.grdVerlagszusammanschlüsse.Rows(Me.grdVerlagszusammanschlüsse.SelectedRows(0).Index).Cells("ISBNPräfix").Value & " wirklich entfernt werden?", BelletraMsgBoxStyle.YesNo, "Präfix entfernen", "Präfix nicht entfernen") = BelletraMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Soll der Präfix" & Me.grdVerlagszusammanschlüsse.Rows(Me.grdVerlagszusammanschlüsse.SelectedRows(0).Index).Cells("ISBNPräfix").Value & " wirklich entfernt werden?", EvrovanMsgBoxStyle.ButtonYesNo, "Präfix entfernen", "Präfix nicht entfernen") = EvrovanMsgBoxResult.EvrovanYes Then
 
             Dim md As New clsDaten_Artikel_Verlagszuweisung
 
@@ -273,7 +273,7 @@ Public Class AdrDetailsVerlagszusammenschlüsse
         Dim m_PraefixString As String = Me.txtPraefix.Text
 
         If m_PraefixString = "" Then
-            BelletraMsgBox.Show("Der Präfix darf nicht leer sein!", BelletraMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Der Präfix darf nicht leer sein!", EvrovanMsgBoxStyle.ButtonOKOnly)
             Me.txtPraefix.Focus()
             Exit Sub
         End If
@@ -281,7 +281,7 @@ Public Class AdrDetailsVerlagszusammenschlüsse
         ' The discount is typed as a percentage and divided by 100 when it is stored, so 12,5 is
         ' saved as 0.125.
         If Me.txtRabatt.Text = "" OrElse IsNumeric(Me.txtRabatt.Text) = False Then
-            BelletraMsgBox.Show("Der Rabatt darf nicht leer oder muss eine gültige Zahl sein!", BelletraMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Der Rabatt darf nicht leer oder muss eine gültige Zahl sein!", EvrovanMsgBoxStyle.ButtonOKOnly)
             Me.txtRabatt.Focus()
             Exit Sub
         End If
@@ -289,7 +289,7 @@ Public Class AdrDetailsVerlagszusammenschlüsse
         ' 0 is "<undefiniert>" and passes this check; only an empty or negative selection is
         ' rejected.
         If Me.cmbVerlagsgruppe.SelectedValue Is Nothing OrElse Me.cmbVerlagsgruppe.SelectedValue < 0 Then
-            BelletraMsgBox.Show("Die Verlagsgruppe darf nicht leer sein!", BelletraMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Die Verlagsgruppe darf nicht leer sein!", EvrovanMsgBoxStyle.ButtonOKOnly)
             Me.cmbVerlagsgruppe.Focus()
             Exit Sub
         End If
@@ -318,7 +318,7 @@ Public Class AdrDetailsVerlagszusammenschlüsse
         If ArBack.Count > 1 Then
 
             ' Answering No leaves before anything is written.
-            If BelletraMsgBox.Show("Sie haben mehrere Präfixe angegeben. Sollten Präfixe bereits vorhanden sein, werden diese dem aktuellen Lieferanten zugeordnet", BelletraMsgBoxStyle.YesNo, "JA - Präfix umziehen", "Abbrechen") = BelletraMsgBoxResult.No Then
+            If EvrovanMsgBox.Show("Sie haben mehrere Präfixe angegeben. Sollten Präfixe bereits vorhanden sein, werden diese dem aktuellen Lieferanten zugeordnet", EvrovanMsgBoxStyle.ButtonYesNo, "JA - Präfix umziehen", "Abbrechen") = EvrovanMsgBoxResult.EvrovanNo Then
                 Me.txtPraefix.Focus()
                 Exit Sub
             End If
@@ -328,7 +328,7 @@ Public Class AdrDetailsVerlagszusammenschlüsse
             mDatenVorhanden = True
 
             ' This answer applies to every prefix in the list that already exists.
-            mDatenUebernehmen = BelletraMsgBox.Show("Sollten sich duch den Umzug des Präfix auch die Auslieferung und / oder der Zusammenschluss ändern, sollen diese Daten dann ebenfalls angepasst werden", BelletraMsgBoxStyle.YesNo, "JA - Daten aktualisieren", "NEIN - Daten unverändert lassen") = BelletraMsgBoxResult.Yes
+            mDatenUebernehmen = EvrovanMsgBox.Show("Sollten sich duch den Umzug des Präfix auch die Auslieferung und / oder der Zusammenschluss ändern, sollen diese Daten dann ebenfalls angepasst werden", EvrovanMsgBoxStyle.ButtonYesNo, "JA - Daten aktualisieren", "NEIN - Daten unverändert lassen") = EvrovanMsgBoxResult.EvrovanYes
         End If
 
 
@@ -352,13 +352,13 @@ Public Class AdrDetailsVerlagszusammenschlüsse
                 If Not mDatenVorhanden Then
                     ' Reached only with a single prefix, so cancelling here leaves nothing
                     ' written.
-                    If BelletraMsgBox.Show("ISBNPräfix schon vorhanden! Soll der Präfix dem aktuellen Lieferanten zugeordnet werden", BelletraMsgBoxStyle.YesNo, "JA - Präfix umziehen", "Abbrechen") <> BelletraMsgBoxResult.Yes Then
+                    If EvrovanMsgBox.Show("ISBNPräfix schon vorhanden! Soll der Präfix dem aktuellen Lieferanten zugeordnet werden", EvrovanMsgBoxStyle.ButtonYesNo, "JA - Präfix umziehen", "Abbrechen") <> EvrovanMsgBoxResult.EvrovanYes Then
                         Exit Sub
                     End If
                 End If
 
                 'Nach der Änderung des Präfix, Datenupdate des Verlages vornehmen
-                If mDatenUebernehmen OrElse BelletraMsgBox.Show("Sollten sich duch den Umzug des Präfix auch die Auslieferung und / oder der Zusammenschluss ändern, sollen diese Daten dann ebenfalls angepasst werden", BelletraMsgBoxStyle.YesNo, "JA - Daten aktualisieren", "NEIN - Daten unverändert lassen") = BelletraMsgBoxResult.Yes Then
+                If mDatenUebernehmen OrElse EvrovanMsgBox.Show("Sollten sich duch den Umzug des Präfix auch die Auslieferung und / oder der Zusammenschluss ändern, sollen diese Daten dann ebenfalls angepasst werden", EvrovanMsgBoxStyle.ButtonYesNo, "JA - Daten aktualisieren", "NEIN - Daten unverändert lassen") = EvrovanMsgBoxResult.EvrovanYes Then
 
                     ' The supplier's TypID decides what a moved prefix carries. A distributor
                     ' clears the publisher group and sets itself as distributor. A publisher group

@@ -1,54 +1,54 @@
 Partial Class AdrImport
-    Inherits Basis.Vorgaben.VorgabeForm
+    Inherits Quatero.Basis.Vorgaben.VorgabeForm
 
     Friend WithEvents TabControl As System.Windows.Forms.TabControl
     Friend WithEvents TabImport As System.Windows.Forms.TabPage
     Friend WithEvents TabEinstellungen As System.Windows.Forms.TabPage
-    Friend WithEvents grdImport As Basis.Controls.BelletraDataGridView
-    Friend WithEvents btnNeueDatei As Basis.Controls.BelletraButton
-    Friend WithEvents btnAdressenImportieren As Basis.Controls.BelletraButton
+    Friend WithEvents grdImport As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents btnNeueDatei As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnAdressenImportieren As Quatero.Controls.EvrovanButton
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents grpProfildetails As System.Windows.Forms.GroupBox
-    Friend WithEvents btnSpeichern As Basis.Controls.BelletraButton
-    Friend WithEvents btnLöschen As Basis.Controls.BelletraButton
-    Friend WithEvents btnNeu As Basis.Controls.BelletraButton
-    Friend WithEvents cmbProfile As Basis.Controls.BelletraComboBox
+    Friend WithEvents btnSpeichern As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnLöschen As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnNeu As Quatero.Controls.EvrovanButton
+    Friend WithEvents cmbProfile As Quatero.Controls.EvrovanComboBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents cmbTrennzeichen As Basis.Controls.BelletraComboBox
-    Friend WithEvents txtProfilname As Basis.Controls.BelletraTextBox
+    Friend WithEvents cmbTrennzeichen As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents txtProfilname As Quatero.Controls.EvrovanTextBox
     Friend WithEvents chkErsteZeileAnders As System.Windows.Forms.CheckBox
-    Friend WithEvents cmbUmschlusszeichen As Basis.Controls.BelletraComboBox
-    Friend WithEvents grdVorschau As Basis.Controls.BelletraDataGridView
+    Friend WithEvents cmbUmschlusszeichen As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents grdVorschau As Quatero.Controls.EvrovanDataGridView
     Friend WithEvents Label20 As System.Windows.Forms.Label
     Friend WithEvents bs As System.Windows.Forms.BindingSource
     Friend WithEvents lblDatei As System.Windows.Forms.Label
     Friend WithEvents lblGrdVorschauLeer As System.Windows.Forms.Label
     Friend WithEvents lblDateiPfadVorschau As System.Windows.Forms.Label
-    Friend WithEvents btnDateiVorschau As Basis.Controls.BelletraButton
+    Friend WithEvents btnDateiVorschau As Quatero.Controls.EvrovanButton
     Friend WithEvents chkSpaltenstellenFest As System.Windows.Forms.CheckBox
     Friend WithEvents Label24 As System.Windows.Forms.Label
     Friend WithEvents bsProfilStellen As System.Windows.Forms.BindingSource
-    Friend WithEvents bNavProfilStellen As Basis.Controls.BelletraBindingNavigator
-    Friend WithEvents BindingNavigatorAddItem As Basis.Controls.BelletraSmallToolStripButton
-    Friend WithEvents BindingNavigatorDeleteItem As Basis.Controls.BelletraSmallToolStripButton
-    Friend WithEvents txtFeldLand As Basis.Controls.BelletraTextBox
+    Friend WithEvents bNavProfilStellen As Quatero.Controls.EvrovanBindingNavigator
+    Friend WithEvents BindingNavigatorAddItem As Quatero.Controls.EvrovanSmallToolStripButton
+    Friend WithEvents BindingNavigatorDeleteItem As Quatero.Controls.EvrovanSmallToolStripButton
+    Friend WithEvents txtFeldLand As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label17 As System.Windows.Forms.Label
-    Friend WithEvents txtFeldStraße As Basis.Controls.BelletraTextBox
+    Friend WithEvents txtFeldStraße As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label16 As System.Windows.Forms.Label
-    Friend WithEvents txtFeldName3 As Basis.Controls.BelletraTextBox
+    Friend WithEvents txtFeldName3 As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label15 As System.Windows.Forms.Label
-    Friend WithEvents txtFeldName2 As Basis.Controls.BelletraTextBox
+    Friend WithEvents txtFeldName2 As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label14 As System.Windows.Forms.Label
-    Friend WithEvents txtFeldName1 As Basis.Controls.BelletraTextBox
+    Friend WithEvents txtFeldName1 As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label13 As System.Windows.Forms.Label
-    Friend WithEvents txtFeldAnrede As Basis.Controls.BelletraTextBox
+    Friend WithEvents txtFeldAnrede As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label12 As System.Windows.Forms.Label
 End Class

@@ -1,48 +1,48 @@
 Partial Class AdrImport
-    Inherits Belletra.Basis.Vorgaben.VorgabeForm
+    Inherits Quatero.Basis.Vorgaben.VorgabeForm
 
-    Friend WithEvents txtFeldSuchname As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtFeldSuchname As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label11 As System.Windows.Forms.Label
-    Friend WithEvents txtFeldNummer As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtFeldNummer As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents txtFeldExterneBemerkung As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtFeldExterneBemerkung As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label28 As System.Windows.Forms.Label
-    Friend WithEvents txtFeldInterneBemerkung As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtFeldInterneBemerkung As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label18 As System.Windows.Forms.Label
-    Friend WithEvents txtFeldWebsite As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtFeldWebsite As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label19 As System.Windows.Forms.Label
-    Friend WithEvents txtFeldEMail As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtFeldEMail As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label21 As System.Windows.Forms.Label
-    Friend WithEvents txtFeldMobil As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtFeldMobil As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label22 As System.Windows.Forms.Label
-    Friend WithEvents txtFeldFax As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtFeldFax As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label23 As System.Windows.Forms.Label
-    Friend WithEvents txtFeldTelefon As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtFeldTelefon As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label25 As System.Windows.Forms.Label
-    Friend WithEvents txtFeldOrt As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtFeldOrt As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label26 As System.Windows.Forms.Label
-    Friend WithEvents txtFeldPLZ As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtFeldPLZ As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label27 As System.Windows.Forms.Label
-    Friend WithEvents grdProfilStellen As Belletra.Basis.Controls.BelletraDataGridView
-    Friend WithEvents btnPlatzhalterNummer As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnPlatzhalterPLZ As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnPlatzhalterLand As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnPlatzhalterStraße As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnPlatzhalterName3 As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnPlatzhalterName2 As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnPlatzhalterName1 As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnPlatzhalterAnrede As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnPlatzhalterSuchname As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnPlatzhalterExterneBemerkung As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnPlatzhalterInterneBemerkung As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnPlatzhalterWebsite As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnPlatzhalterEMail As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnPlatzhalterMobil As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnPlatzhalterFax As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnPlatzhalterTelefon As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnPlatzhalterOrt As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnSpalteneinstellAnzeigen As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents bNavImport As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents grdProfilStellen As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents btnPlatzhalterNummer As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterPLZ As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterLand As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterStraße As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterName3 As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterName2 As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterName1 As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterAnrede As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterSuchname As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterExterneBemerkung As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterInterneBemerkung As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterWebsite As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterEMail As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterMobil As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterFax As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterTelefon As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPlatzhalterOrt As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnSpalteneinstellAnzeigen As Quatero.Controls.EvrovanButton
+    Friend WithEvents bNavImport As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents btnAktualisieren As System.Windows.Forms.ToolStripButton

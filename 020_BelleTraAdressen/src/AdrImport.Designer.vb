@@ -1,5 +1,5 @@
 Partial Class AdrImport
-    Inherits Basis.Vorgaben.VorgabeForm
+    Inherits Quatero.Basis.Vorgaben.VorgabeForm
 
     'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
     'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
@@ -11,94 +11,94 @@ Partial Class AdrImport
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.TabControl = New System.Windows.Forms.TabControl()
         Me.TabImport = New System.Windows.Forms.TabPage()
-        Me.bNavImport = New BelleTra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavImport = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.btnAktualisieren = New System.Windows.Forms.ToolStripButton()
         Me.lblDatei = New System.Windows.Forms.Label()
-        Me.grdImport = New BelleTra.Basis.Controls.BelletraDataGridView()
+        Me.grdImport = New Quatero.Controls.EvrovanDataGridView()
         Me.TabEinstellungen = New System.Windows.Forms.TabPage()
-        Me.btnSpeichern = New BelleTra.Basis.Controls.BelletraButton()
-        Me.btnLöschen = New BelleTra.Basis.Controls.BelletraButton()
-        Me.btnNeu = New BelleTra.Basis.Controls.BelletraButton()
-        Me.cmbProfile = New BelleTra.Basis.Controls.BelletraComboBox()
+        Me.btnSpeichern = New Quatero.Controls.EvrovanButton()
+        Me.btnLöschen = New Quatero.Controls.EvrovanButton()
+        Me.btnNeu = New Quatero.Controls.EvrovanButton()
+        Me.cmbProfile = New Quatero.Controls.EvrovanComboBox()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.grpProfildetails = New System.Windows.Forms.GroupBox()
-        Me.cmbUntergruppe = New BelleTra.Basis.Controls.BelletraComboBox()
+        Me.cmbUntergruppe = New Quatero.Controls.EvrovanComboBox()
         Me.Label29 = New System.Windows.Forms.Label()
-        Me.grdProfilStellen = New BelleTra.Basis.Controls.BelletraDataGridView()
-        Me.btnSpalteneinstellAnzeigen = New BelleTra.Basis.Controls.BelletraButton()
-        Me.bNavProfilStellen = New BelleTra.Basis.Controls.BelletraBindingNavigator(Me.components)
-        Me.BindingNavigatorAddItem = New BelleTra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.BindingNavigatorDeleteItem = New BelleTra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.btnPlatzhalterExterneBemerkung = New BelleTra.Basis.Controls.BelletraButton()
-        Me.btnPlatzhalterInterneBemerkung = New BelleTra.Basis.Controls.BelletraButton()
-        Me.btnPlatzhalterWebsite = New BelleTra.Basis.Controls.BelletraButton()
-        Me.btnPlatzhalterEMail = New BelleTra.Basis.Controls.BelletraButton()
-        Me.btnPlatzhalterMobil = New BelleTra.Basis.Controls.BelletraButton()
-        Me.btnPlatzhalterFax = New BelleTra.Basis.Controls.BelletraButton()
-        Me.btnPlatzhalterTelefon = New BelleTra.Basis.Controls.BelletraButton()
-        Me.btnPlatzhalterOrt = New BelleTra.Basis.Controls.BelletraButton()
-        Me.btnPlatzhalterPLZ = New BelleTra.Basis.Controls.BelletraButton()
-        Me.btnPlatzhalterLand = New BelleTra.Basis.Controls.BelletraButton()
-        Me.btnPlatzhalterStraße = New BelleTra.Basis.Controls.BelletraButton()
-        Me.btnPlatzhalterName3 = New BelleTra.Basis.Controls.BelletraButton()
-        Me.btnPlatzhalterName2 = New BelleTra.Basis.Controls.BelletraButton()
-        Me.btnPlatzhalterName1 = New BelleTra.Basis.Controls.BelletraButton()
-        Me.btnPlatzhalterAnrede = New BelleTra.Basis.Controls.BelletraButton()
-        Me.btnPlatzhalterSuchname = New BelleTra.Basis.Controls.BelletraButton()
-        Me.btnPlatzhalterNummer = New BelleTra.Basis.Controls.BelletraButton()
-        Me.txtFeldExterneBemerkung = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.grdProfilStellen = New Quatero.Controls.EvrovanDataGridView()
+        Me.btnSpalteneinstellAnzeigen = New Quatero.Controls.EvrovanButton()
+        Me.bNavProfilStellen = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
+        Me.BindingNavigatorAddItem = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.BindingNavigatorDeleteItem = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.btnPlatzhalterExterneBemerkung = New Quatero.Controls.EvrovanButton()
+        Me.btnPlatzhalterInterneBemerkung = New Quatero.Controls.EvrovanButton()
+        Me.btnPlatzhalterWebsite = New Quatero.Controls.EvrovanButton()
+        Me.btnPlatzhalterEMail = New Quatero.Controls.EvrovanButton()
+        Me.btnPlatzhalterMobil = New Quatero.Controls.EvrovanButton()
+        Me.btnPlatzhalterFax = New Quatero.Controls.EvrovanButton()
+        Me.btnPlatzhalterTelefon = New Quatero.Controls.EvrovanButton()
+        Me.btnPlatzhalterOrt = New Quatero.Controls.EvrovanButton()
+        Me.btnPlatzhalterPLZ = New Quatero.Controls.EvrovanButton()
+        Me.btnPlatzhalterLand = New Quatero.Controls.EvrovanButton()
+        Me.btnPlatzhalterStraße = New Quatero.Controls.EvrovanButton()
+        Me.btnPlatzhalterName3 = New Quatero.Controls.EvrovanButton()
+        Me.btnPlatzhalterName2 = New Quatero.Controls.EvrovanButton()
+        Me.btnPlatzhalterName1 = New Quatero.Controls.EvrovanButton()
+        Me.btnPlatzhalterAnrede = New Quatero.Controls.EvrovanButton()
+        Me.btnPlatzhalterSuchname = New Quatero.Controls.EvrovanButton()
+        Me.btnPlatzhalterNummer = New Quatero.Controls.EvrovanButton()
+        Me.txtFeldExterneBemerkung = New Quatero.Controls.EvrovanTextBox()
         Me.Label28 = New System.Windows.Forms.Label()
-        Me.txtFeldInterneBemerkung = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.txtFeldInterneBemerkung = New Quatero.Controls.EvrovanTextBox()
         Me.Label18 = New System.Windows.Forms.Label()
-        Me.txtFeldWebsite = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.txtFeldWebsite = New Quatero.Controls.EvrovanTextBox()
         Me.Label19 = New System.Windows.Forms.Label()
-        Me.txtFeldEMail = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.txtFeldEMail = New Quatero.Controls.EvrovanTextBox()
         Me.Label21 = New System.Windows.Forms.Label()
-        Me.txtFeldMobil = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.txtFeldMobil = New Quatero.Controls.EvrovanTextBox()
         Me.Label22 = New System.Windows.Forms.Label()
-        Me.txtFeldFax = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.txtFeldFax = New Quatero.Controls.EvrovanTextBox()
         Me.Label23 = New System.Windows.Forms.Label()
-        Me.txtFeldTelefon = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.txtFeldTelefon = New Quatero.Controls.EvrovanTextBox()
         Me.Label25 = New System.Windows.Forms.Label()
-        Me.txtFeldOrt = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.txtFeldOrt = New Quatero.Controls.EvrovanTextBox()
         Me.Label26 = New System.Windows.Forms.Label()
-        Me.txtFeldPLZ = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.txtFeldPLZ = New Quatero.Controls.EvrovanTextBox()
         Me.Label27 = New System.Windows.Forms.Label()
-        Me.txtFeldLand = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.txtFeldLand = New Quatero.Controls.EvrovanTextBox()
         Me.Label17 = New System.Windows.Forms.Label()
-        Me.txtFeldStraße = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.txtFeldStraße = New Quatero.Controls.EvrovanTextBox()
         Me.Label16 = New System.Windows.Forms.Label()
-        Me.txtFeldName3 = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.txtFeldName3 = New Quatero.Controls.EvrovanTextBox()
         Me.Label15 = New System.Windows.Forms.Label()
-        Me.txtFeldName2 = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.txtFeldName2 = New Quatero.Controls.EvrovanTextBox()
         Me.Label14 = New System.Windows.Forms.Label()
-        Me.txtFeldName1 = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.txtFeldName1 = New Quatero.Controls.EvrovanTextBox()
         Me.Label13 = New System.Windows.Forms.Label()
-        Me.txtFeldAnrede = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.txtFeldAnrede = New Quatero.Controls.EvrovanTextBox()
         Me.Label12 = New System.Windows.Forms.Label()
-        Me.txtFeldSuchname = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.txtFeldSuchname = New Quatero.Controls.EvrovanTextBox()
         Me.Label11 = New System.Windows.Forms.Label()
-        Me.txtFeldNummer = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.txtFeldNummer = New Quatero.Controls.EvrovanTextBox()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.chkSpaltenstellenFest = New System.Windows.Forms.CheckBox()
         Me.Label24 = New System.Windows.Forms.Label()
         Me.lblDateiPfadVorschau = New System.Windows.Forms.Label()
-        Me.btnDateiVorschau = New BelleTra.Basis.Controls.BelletraButton()
+        Me.btnDateiVorschau = New Quatero.Controls.EvrovanButton()
         Me.lblGrdVorschauLeer = New System.Windows.Forms.Label()
-        Me.grdVorschau = New BelleTra.Basis.Controls.BelletraDataGridView()
+        Me.grdVorschau = New Quatero.Controls.EvrovanDataGridView()
         Me.Label20 = New System.Windows.Forms.Label()
         Me.chkErsteZeileAnders = New System.Windows.Forms.CheckBox()
-        Me.cmbUmschlusszeichen = New BelleTra.Basis.Controls.BelletraComboBox()
-        Me.cmbTrennzeichen = New BelleTra.Basis.Controls.BelletraComboBox()
-        Me.txtProfilname = New BelleTra.Basis.Controls.BelletraTextBox()
+        Me.cmbUmschlusszeichen = New Quatero.Controls.EvrovanComboBox()
+        Me.cmbTrennzeichen = New Quatero.Controls.EvrovanComboBox()
+        Me.txtProfilname = New Quatero.Controls.EvrovanTextBox()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.Label9 = New System.Windows.Forms.Label()
         Me.Label8 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.btnNeueDatei = New BelleTra.Basis.Controls.BelletraButton()
-        Me.btnAdressenImportieren = New BelleTra.Basis.Controls.BelletraButton()
+        Me.btnNeueDatei = New Quatero.Controls.EvrovanButton()
+        Me.btnAdressenImportieren = New Quatero.Controls.EvrovanButton()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
@@ -109,7 +109,7 @@ Partial Class AdrImport
         Me.bsImport = New System.Windows.Forms.BindingSource(Me.components)
         Me.Label30 = New System.Windows.Forms.Label()
         Me.Label31 = New System.Windows.Forms.Label()
-        Me.btnNummernChecken = New BelleTra.Basis.Controls.BelletraButton()
+        Me.btnNummernChecken = New Quatero.Controls.EvrovanButton()
         Me.TabControl.SuspendLayout()
         Me.TabImport.SuspendLayout()
         CType(Me.bNavImport, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -224,11 +224,11 @@ Partial Class AdrImport
         Me.grdImport.ShowCellToolTips = False
         Me.grdImport.Size = New System.Drawing.Size(764, 430)
         Me.grdImport.TabIndex = 0
-        Me.grdImport.BelletraDGVColsNotInvisible = New String(-1) {}
-        Me.grdImport.BelletraDGVEditColumns = Nothing
-        Me.grdImport.BelletraDGVRegistryKey = "AdrImport_grdImport"
-        Me.grdImport.BelletraDGVSaveOption = BelleTra.Basis.Controls.BelletraDataGridViewSaveOption.kein
-        Me.grdImport.BelletraDGVShowColumnsMenue = False
+        Me.grdImport.EvrovanDGVColsNotInvisible = New String(-1) {}
+        Me.grdImport.EvrovanDGVEditColumns = Nothing
+        Me.grdImport.EvrovanDGVRegistryKey = "AdrImport_grdImport"
+        Me.grdImport.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
+        Me.grdImport.EvrovanDGVShowColumnsMenue = False
         '
         'TabEinstellungen
         '
@@ -268,9 +268,9 @@ Partial Class AdrImport
         Me.btnSpeichern.Belletra_BorderRadius = 0
         Me.btnSpeichern.Belletra_BorderSize = 1
         Me.btnSpeichern.Belletra_UseCustomFlatDesign = False
-        Me.btnSpeichern.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnSpeichern.BelletraClickOnEnter = False
-        Me.btnSpeichern.BelletraImageKey = "Speichern"
+        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnSpeichern.EvrovanClickOnEnter = False
+        Me.btnSpeichern.EvrovanImageKey = "Speichern"
         '
         'btnLöschen
         '
@@ -293,9 +293,9 @@ Partial Class AdrImport
         Me.btnLöschen.Belletra_BorderRadius = 0
         Me.btnLöschen.Belletra_BorderSize = 1
         Me.btnLöschen.Belletra_UseCustomFlatDesign = False
-        Me.btnLöschen.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnLöschen.BelletraClickOnEnter = False
-        Me.btnLöschen.BelletraImageKey = "Minus"
+        Me.btnLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnLöschen.EvrovanClickOnEnter = False
+        Me.btnLöschen.EvrovanImageKey = "Minus"
         '
         'btnNeu
         '
@@ -318,9 +318,9 @@ Partial Class AdrImport
         Me.btnNeu.Belletra_BorderRadius = 0
         Me.btnNeu.Belletra_BorderSize = 1
         Me.btnNeu.Belletra_UseCustomFlatDesign = False
-        Me.btnNeu.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnNeu.BelletraClickOnEnter = False
-        Me.btnNeu.BelletraImageKey = "Plus"
+        Me.btnNeu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnNeu.EvrovanClickOnEnter = False
+        Me.btnNeu.EvrovanImageKey = "Plus"
         '
         'cmbProfile
         '
@@ -464,11 +464,11 @@ Partial Class AdrImport
         Me.grdProfilStellen.Size = New System.Drawing.Size(407, 216)
         Me.grdProfilStellen.TabIndex = 118
         Me.grdProfilStellen.Tag = "SpaltenstellenFest"
-        Me.grdProfilStellen.BelletraAllowUsersToSortColumns = False
-        Me.grdProfilStellen.BelletraDGVColsNotInvisible = Nothing
-        Me.grdProfilStellen.BelletraDGVEditColumns = Nothing
-        Me.grdProfilStellen.BelletraDGVRegistryKey = ""
-        Me.grdProfilStellen.BelletraDGVSaveOption = BelleTra.Basis.Controls.BelletraDataGridViewSaveOption.kein
+        Me.grdProfilStellen.EvrovanAllowUsersToSortColumns = False
+        Me.grdProfilStellen.EvrovanDGVColsNotInvisible = Nothing
+        Me.grdProfilStellen.EvrovanDGVEditColumns = Nothing
+        Me.grdProfilStellen.EvrovanDGVRegistryKey = ""
+        Me.grdProfilStellen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdProfilStellen.Visible = False
         '
         'btnSpalteneinstellAnzeigen
@@ -490,9 +490,9 @@ Partial Class AdrImport
         Me.btnSpalteneinstellAnzeigen.Belletra_BorderRadius = 0
         Me.btnSpalteneinstellAnzeigen.Belletra_BorderSize = 1
         Me.btnSpalteneinstellAnzeigen.Belletra_UseCustomFlatDesign = False
-        Me.btnSpalteneinstellAnzeigen.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnSpalteneinstellAnzeigen.BelletraClickOnEnter = False
-        Me.btnSpalteneinstellAnzeigen.BelletraImageKey = Nothing
+        Me.btnSpalteneinstellAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnSpalteneinstellAnzeigen.EvrovanClickOnEnter = False
+        Me.btnSpalteneinstellAnzeigen.EvrovanImageKey = Nothing
         '
         'bNavProfilStellen
         '
@@ -525,7 +525,7 @@ Partial Class AdrImport
         Me.BindingNavigatorAddItem.Name = "BindingNavigatorAddItem"
         Me.BindingNavigatorAddItem.Size = New System.Drawing.Size(23, 22)
         Me.BindingNavigatorAddItem.Text = "Neues Feld"
-        Me.BindingNavigatorAddItem.BelletraImageKey = "Plus"
+        Me.BindingNavigatorAddItem.EvrovanImageKey = "Plus"
         '
         'BindingNavigatorDeleteItem
         '
@@ -535,7 +535,7 @@ Partial Class AdrImport
         Me.BindingNavigatorDeleteItem.Name = "BindingNavigatorDeleteItem"
         Me.BindingNavigatorDeleteItem.Size = New System.Drawing.Size(23, 22)
         Me.BindingNavigatorDeleteItem.Text = "Feld löschen"
-        Me.BindingNavigatorDeleteItem.BelletraImageKey = "Minus"
+        Me.BindingNavigatorDeleteItem.EvrovanImageKey = "Minus"
         '
         'btnPlatzhalterExterneBemerkung
         '
@@ -555,9 +555,9 @@ Partial Class AdrImport
         Me.btnPlatzhalterExterneBemerkung.Belletra_BorderRadius = 3
         Me.btnPlatzhalterExterneBemerkung.Belletra_BorderSize = 1
         Me.btnPlatzhalterExterneBemerkung.Belletra_UseCustomFlatDesign = False
-        Me.btnPlatzhalterExterneBemerkung.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnPlatzhalterExterneBemerkung.BelletraClickOnEnter = False
-        Me.btnPlatzhalterExterneBemerkung.BelletraImageKey = "Plus"
+        Me.btnPlatzhalterExterneBemerkung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPlatzhalterExterneBemerkung.EvrovanClickOnEnter = False
+        Me.btnPlatzhalterExterneBemerkung.EvrovanImageKey = "Plus"
         Me.btnPlatzhalterExterneBemerkung.Visible = False
         '
         'btnPlatzhalterInterneBemerkung
@@ -578,9 +578,9 @@ Partial Class AdrImport
         Me.btnPlatzhalterInterneBemerkung.Belletra_BorderRadius = 3
         Me.btnPlatzhalterInterneBemerkung.Belletra_BorderSize = 1
         Me.btnPlatzhalterInterneBemerkung.Belletra_UseCustomFlatDesign = False
-        Me.btnPlatzhalterInterneBemerkung.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnPlatzhalterInterneBemerkung.BelletraClickOnEnter = False
-        Me.btnPlatzhalterInterneBemerkung.BelletraImageKey = "Plus"
+        Me.btnPlatzhalterInterneBemerkung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPlatzhalterInterneBemerkung.EvrovanClickOnEnter = False
+        Me.btnPlatzhalterInterneBemerkung.EvrovanImageKey = "Plus"
         '
         'btnPlatzhalterWebsite
         '
@@ -600,9 +600,9 @@ Partial Class AdrImport
         Me.btnPlatzhalterWebsite.Belletra_BorderRadius = 3
         Me.btnPlatzhalterWebsite.Belletra_BorderSize = 1
         Me.btnPlatzhalterWebsite.Belletra_UseCustomFlatDesign = False
-        Me.btnPlatzhalterWebsite.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnPlatzhalterWebsite.BelletraClickOnEnter = False
-        Me.btnPlatzhalterWebsite.BelletraImageKey = "Plus"
+        Me.btnPlatzhalterWebsite.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPlatzhalterWebsite.EvrovanClickOnEnter = False
+        Me.btnPlatzhalterWebsite.EvrovanImageKey = "Plus"
         '
         'btnPlatzhalterEMail
         '
@@ -622,9 +622,9 @@ Partial Class AdrImport
         Me.btnPlatzhalterEMail.Belletra_BorderRadius = 3
         Me.btnPlatzhalterEMail.Belletra_BorderSize = 1
         Me.btnPlatzhalterEMail.Belletra_UseCustomFlatDesign = False
-        Me.btnPlatzhalterEMail.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnPlatzhalterEMail.BelletraClickOnEnter = False
-        Me.btnPlatzhalterEMail.BelletraImageKey = "Plus"
+        Me.btnPlatzhalterEMail.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPlatzhalterEMail.EvrovanClickOnEnter = False
+        Me.btnPlatzhalterEMail.EvrovanImageKey = "Plus"
         '
         'btnPlatzhalterMobil
         '
@@ -644,9 +644,9 @@ Partial Class AdrImport
         Me.btnPlatzhalterMobil.Belletra_BorderRadius = 3
         Me.btnPlatzhalterMobil.Belletra_BorderSize = 1
         Me.btnPlatzhalterMobil.Belletra_UseCustomFlatDesign = False
-        Me.btnPlatzhalterMobil.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnPlatzhalterMobil.BelletraClickOnEnter = False
-        Me.btnPlatzhalterMobil.BelletraImageKey = "Plus"
+        Me.btnPlatzhalterMobil.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPlatzhalterMobil.EvrovanClickOnEnter = False
+        Me.btnPlatzhalterMobil.EvrovanImageKey = "Plus"
         '
         'btnPlatzhalterFax
         '
@@ -666,9 +666,9 @@ Partial Class AdrImport
         Me.btnPlatzhalterFax.Belletra_BorderRadius = 3
         Me.btnPlatzhalterFax.Belletra_BorderSize = 1
         Me.btnPlatzhalterFax.Belletra_UseCustomFlatDesign = False
-        Me.btnPlatzhalterFax.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnPlatzhalterFax.BelletraClickOnEnter = False
-        Me.btnPlatzhalterFax.BelletraImageKey = "Plus"
+        Me.btnPlatzhalterFax.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPlatzhalterFax.EvrovanClickOnEnter = False
+        Me.btnPlatzhalterFax.EvrovanImageKey = "Plus"
         '
         'btnPlatzhalterTelefon
         '
@@ -688,9 +688,9 @@ Partial Class AdrImport
         Me.btnPlatzhalterTelefon.Belletra_BorderRadius = 3
         Me.btnPlatzhalterTelefon.Belletra_BorderSize = 1
         Me.btnPlatzhalterTelefon.Belletra_UseCustomFlatDesign = False
-        Me.btnPlatzhalterTelefon.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnPlatzhalterTelefon.BelletraClickOnEnter = False
-        Me.btnPlatzhalterTelefon.BelletraImageKey = "Plus"
+        Me.btnPlatzhalterTelefon.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPlatzhalterTelefon.EvrovanClickOnEnter = False
+        Me.btnPlatzhalterTelefon.EvrovanImageKey = "Plus"
         '
         'btnPlatzhalterOrt
         '
@@ -710,9 +710,9 @@ Partial Class AdrImport
         Me.btnPlatzhalterOrt.Belletra_BorderRadius = 3
         Me.btnPlatzhalterOrt.Belletra_BorderSize = 1
         Me.btnPlatzhalterOrt.Belletra_UseCustomFlatDesign = False
-        Me.btnPlatzhalterOrt.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnPlatzhalterOrt.BelletraClickOnEnter = False
-        Me.btnPlatzhalterOrt.BelletraImageKey = "Plus"
+        Me.btnPlatzhalterOrt.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPlatzhalterOrt.EvrovanClickOnEnter = False
+        Me.btnPlatzhalterOrt.EvrovanImageKey = "Plus"
         '
         'btnPlatzhalterPLZ
         '
@@ -732,9 +732,9 @@ Partial Class AdrImport
         Me.btnPlatzhalterPLZ.Belletra_BorderRadius = 3
         Me.btnPlatzhalterPLZ.Belletra_BorderSize = 1
         Me.btnPlatzhalterPLZ.Belletra_UseCustomFlatDesign = False
-        Me.btnPlatzhalterPLZ.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnPlatzhalterPLZ.BelletraClickOnEnter = False
-        Me.btnPlatzhalterPLZ.BelletraImageKey = "Plus"
+        Me.btnPlatzhalterPLZ.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPlatzhalterPLZ.EvrovanClickOnEnter = False
+        Me.btnPlatzhalterPLZ.EvrovanImageKey = "Plus"
         '
         'btnPlatzhalterLand
         '
@@ -754,9 +754,9 @@ Partial Class AdrImport
         Me.btnPlatzhalterLand.Belletra_BorderRadius = 3
         Me.btnPlatzhalterLand.Belletra_BorderSize = 1
         Me.btnPlatzhalterLand.Belletra_UseCustomFlatDesign = False
-        Me.btnPlatzhalterLand.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnPlatzhalterLand.BelletraClickOnEnter = False
-        Me.btnPlatzhalterLand.BelletraImageKey = "Plus"
+        Me.btnPlatzhalterLand.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPlatzhalterLand.EvrovanClickOnEnter = False
+        Me.btnPlatzhalterLand.EvrovanImageKey = "Plus"
         '
         'btnPlatzhalterStraße
         '
@@ -776,9 +776,9 @@ Partial Class AdrImport
         Me.btnPlatzhalterStraße.Belletra_BorderRadius = 3
         Me.btnPlatzhalterStraße.Belletra_BorderSize = 1
         Me.btnPlatzhalterStraße.Belletra_UseCustomFlatDesign = False
-        Me.btnPlatzhalterStraße.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnPlatzhalterStraße.BelletraClickOnEnter = False
-        Me.btnPlatzhalterStraße.BelletraImageKey = "Plus"
+        Me.btnPlatzhalterStraße.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPlatzhalterStraße.EvrovanClickOnEnter = False
+        Me.btnPlatzhalterStraße.EvrovanImageKey = "Plus"
         '
         'btnPlatzhalterName3
         '
@@ -798,9 +798,9 @@ Partial Class AdrImport
         Me.btnPlatzhalterName3.Belletra_BorderRadius = 3
         Me.btnPlatzhalterName3.Belletra_BorderSize = 1
         Me.btnPlatzhalterName3.Belletra_UseCustomFlatDesign = False
-        Me.btnPlatzhalterName3.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnPlatzhalterName3.BelletraClickOnEnter = False
-        Me.btnPlatzhalterName3.BelletraImageKey = "Plus"
+        Me.btnPlatzhalterName3.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPlatzhalterName3.EvrovanClickOnEnter = False
+        Me.btnPlatzhalterName3.EvrovanImageKey = "Plus"
         '
         'btnPlatzhalterName2
         '
@@ -820,9 +820,9 @@ Partial Class AdrImport
         Me.btnPlatzhalterName2.Belletra_BorderRadius = 3
         Me.btnPlatzhalterName2.Belletra_BorderSize = 1
         Me.btnPlatzhalterName2.Belletra_UseCustomFlatDesign = False
-        Me.btnPlatzhalterName2.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnPlatzhalterName2.BelletraClickOnEnter = False
-        Me.btnPlatzhalterName2.BelletraImageKey = "Plus"
+        Me.btnPlatzhalterName2.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPlatzhalterName2.EvrovanClickOnEnter = False
+        Me.btnPlatzhalterName2.EvrovanImageKey = "Plus"
         '
         'btnPlatzhalterName1
         '
@@ -842,9 +842,9 @@ Partial Class AdrImport
         Me.btnPlatzhalterName1.Belletra_BorderRadius = 3
         Me.btnPlatzhalterName1.Belletra_BorderSize = 1
         Me.btnPlatzhalterName1.Belletra_UseCustomFlatDesign = False
-        Me.btnPlatzhalterName1.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnPlatzhalterName1.BelletraClickOnEnter = False
-        Me.btnPlatzhalterName1.BelletraImageKey = "Plus"
+        Me.btnPlatzhalterName1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPlatzhalterName1.EvrovanClickOnEnter = False
+        Me.btnPlatzhalterName1.EvrovanImageKey = "Plus"
         '
         'btnPlatzhalterAnrede
         '
@@ -864,9 +864,9 @@ Partial Class AdrImport
         Me.btnPlatzhalterAnrede.Belletra_BorderRadius = 3
         Me.btnPlatzhalterAnrede.Belletra_BorderSize = 1
         Me.btnPlatzhalterAnrede.Belletra_UseCustomFlatDesign = False
-        Me.btnPlatzhalterAnrede.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnPlatzhalterAnrede.BelletraClickOnEnter = False
-        Me.btnPlatzhalterAnrede.BelletraImageKey = "Plus"
+        Me.btnPlatzhalterAnrede.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPlatzhalterAnrede.EvrovanClickOnEnter = False
+        Me.btnPlatzhalterAnrede.EvrovanImageKey = "Plus"
         '
         'btnPlatzhalterSuchname
         '
@@ -886,9 +886,9 @@ Partial Class AdrImport
         Me.btnPlatzhalterSuchname.Belletra_BorderRadius = 3
         Me.btnPlatzhalterSuchname.Belletra_BorderSize = 1
         Me.btnPlatzhalterSuchname.Belletra_UseCustomFlatDesign = False
-        Me.btnPlatzhalterSuchname.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnPlatzhalterSuchname.BelletraClickOnEnter = False
-        Me.btnPlatzhalterSuchname.BelletraImageKey = "Plus"
+        Me.btnPlatzhalterSuchname.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPlatzhalterSuchname.EvrovanClickOnEnter = False
+        Me.btnPlatzhalterSuchname.EvrovanImageKey = "Plus"
         '
         'btnPlatzhalterNummer
         '
@@ -908,9 +908,9 @@ Partial Class AdrImport
         Me.btnPlatzhalterNummer.Belletra_BorderRadius = 3
         Me.btnPlatzhalterNummer.Belletra_BorderSize = 1
         Me.btnPlatzhalterNummer.Belletra_UseCustomFlatDesign = False
-        Me.btnPlatzhalterNummer.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnPlatzhalterNummer.BelletraClickOnEnter = False
-        Me.btnPlatzhalterNummer.BelletraImageKey = "Plus"
+        Me.btnPlatzhalterNummer.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPlatzhalterNummer.EvrovanClickOnEnter = False
+        Me.btnPlatzhalterNummer.EvrovanImageKey = "Plus"
         '
         'txtFeldExterneBemerkung
         '
@@ -918,16 +918,16 @@ Partial Class AdrImport
         Me.txtFeldExterneBemerkung.Name = "txtFeldExterneBemerkung"
         Me.txtFeldExterneBemerkung.Size = New System.Drawing.Size(96, 20)
         Me.txtFeldExterneBemerkung.TabIndex = 117
-        Me.txtFeldExterneBemerkung.BelletraDataBoundProzentBox = False
-        Me.txtFeldExterneBemerkung.BelletraFormatEnabled = False
-        Me.txtFeldExterneBemerkung.BelletraFormatString = "#,##0.00"
-        Me.txtFeldExterneBemerkung.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
-        Me.txtFeldExterneBemerkung.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtFeldExterneBemerkung.BelletraOnFocusTextSelected = False
-        Me.txtFeldExterneBemerkung.BelletraProzentAusgabeAktivieren = False
-        Me.txtFeldExterneBemerkung.BelletraProzentText = "0,00000"
-        Me.txtFeldExterneBemerkung.BelletraSetDefaultValue = True
-        Me.txtFeldExterneBemerkung.BelletraWinContextMenuEnabled = True
+        Me.txtFeldExterneBemerkung.EvrovanDataBoundProzentBox = False
+        Me.txtFeldExterneBemerkung.EvrovanFormatEnabled = False
+        Me.txtFeldExterneBemerkung.EvrovanFormatString = "#,##0.00"
+        Me.txtFeldExterneBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtFeldExterneBemerkung.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtFeldExterneBemerkung.EvrovanOnFocusTextSelected = False
+        Me.txtFeldExterneBemerkung.EvrovanProzentAusgabeAktivieren = False
+        Me.txtFeldExterneBemerkung.EvrovanProzentText = "0,00000"
+        Me.txtFeldExterneBemerkung.EvrovanSetDefaultValue = True
+        Me.txtFeldExterneBemerkung.EvrovanWinContextMenuEnabled = True
         Me.txtFeldExterneBemerkung.Visible = False
         '
         'Label28
@@ -946,16 +946,16 @@ Partial Class AdrImport
         Me.txtFeldInterneBemerkung.Name = "txtFeldInterneBemerkung"
         Me.txtFeldInterneBemerkung.Size = New System.Drawing.Size(96, 20)
         Me.txtFeldInterneBemerkung.TabIndex = 115
-        Me.txtFeldInterneBemerkung.BelletraDataBoundProzentBox = False
-        Me.txtFeldInterneBemerkung.BelletraFormatEnabled = False
-        Me.txtFeldInterneBemerkung.BelletraFormatString = "#,##0.00"
-        Me.txtFeldInterneBemerkung.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
-        Me.txtFeldInterneBemerkung.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtFeldInterneBemerkung.BelletraOnFocusTextSelected = False
-        Me.txtFeldInterneBemerkung.BelletraProzentAusgabeAktivieren = False
-        Me.txtFeldInterneBemerkung.BelletraProzentText = "0,00000"
-        Me.txtFeldInterneBemerkung.BelletraSetDefaultValue = True
-        Me.txtFeldInterneBemerkung.BelletraWinContextMenuEnabled = True
+        Me.txtFeldInterneBemerkung.EvrovanDataBoundProzentBox = False
+        Me.txtFeldInterneBemerkung.EvrovanFormatEnabled = False
+        Me.txtFeldInterneBemerkung.EvrovanFormatString = "#,##0.00"
+        Me.txtFeldInterneBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtFeldInterneBemerkung.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtFeldInterneBemerkung.EvrovanOnFocusTextSelected = False
+        Me.txtFeldInterneBemerkung.EvrovanProzentAusgabeAktivieren = False
+        Me.txtFeldInterneBemerkung.EvrovanProzentText = "0,00000"
+        Me.txtFeldInterneBemerkung.EvrovanSetDefaultValue = True
+        Me.txtFeldInterneBemerkung.EvrovanWinContextMenuEnabled = True
         '
         'Label18
         '
@@ -972,16 +972,16 @@ Partial Class AdrImport
         Me.txtFeldWebsite.Name = "txtFeldWebsite"
         Me.txtFeldWebsite.Size = New System.Drawing.Size(96, 20)
         Me.txtFeldWebsite.TabIndex = 113
-        Me.txtFeldWebsite.BelletraDataBoundProzentBox = False
-        Me.txtFeldWebsite.BelletraFormatEnabled = False
-        Me.txtFeldWebsite.BelletraFormatString = "#,##0.00"
-        Me.txtFeldWebsite.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
-        Me.txtFeldWebsite.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtFeldWebsite.BelletraOnFocusTextSelected = False
-        Me.txtFeldWebsite.BelletraProzentAusgabeAktivieren = False
-        Me.txtFeldWebsite.BelletraProzentText = "0,00000"
-        Me.txtFeldWebsite.BelletraSetDefaultValue = True
-        Me.txtFeldWebsite.BelletraWinContextMenuEnabled = True
+        Me.txtFeldWebsite.EvrovanDataBoundProzentBox = False
+        Me.txtFeldWebsite.EvrovanFormatEnabled = False
+        Me.txtFeldWebsite.EvrovanFormatString = "#,##0.00"
+        Me.txtFeldWebsite.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtFeldWebsite.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtFeldWebsite.EvrovanOnFocusTextSelected = False
+        Me.txtFeldWebsite.EvrovanProzentAusgabeAktivieren = False
+        Me.txtFeldWebsite.EvrovanProzentText = "0,00000"
+        Me.txtFeldWebsite.EvrovanSetDefaultValue = True
+        Me.txtFeldWebsite.EvrovanWinContextMenuEnabled = True
         '
         'Label19
         '
@@ -998,16 +998,16 @@ Partial Class AdrImport
         Me.txtFeldEMail.Name = "txtFeldEMail"
         Me.txtFeldEMail.Size = New System.Drawing.Size(96, 20)
         Me.txtFeldEMail.TabIndex = 111
-        Me.txtFeldEMail.BelletraDataBoundProzentBox = False
-        Me.txtFeldEMail.BelletraFormatEnabled = False
-        Me.txtFeldEMail.BelletraFormatString = "#,##0.00"
-        Me.txtFeldEMail.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
-        Me.txtFeldEMail.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtFeldEMail.BelletraOnFocusTextSelected = False
-        Me.txtFeldEMail.BelletraProzentAusgabeAktivieren = False
-        Me.txtFeldEMail.BelletraProzentText = "0,00000"
-        Me.txtFeldEMail.BelletraSetDefaultValue = True
-        Me.txtFeldEMail.BelletraWinContextMenuEnabled = True
+        Me.txtFeldEMail.EvrovanDataBoundProzentBox = False
+        Me.txtFeldEMail.EvrovanFormatEnabled = False
+        Me.txtFeldEMail.EvrovanFormatString = "#,##0.00"
+        Me.txtFeldEMail.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtFeldEMail.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtFeldEMail.EvrovanOnFocusTextSelected = False
+        Me.txtFeldEMail.EvrovanProzentAusgabeAktivieren = False
+        Me.txtFeldEMail.EvrovanProzentText = "0,00000"
+        Me.txtFeldEMail.EvrovanSetDefaultValue = True
+        Me.txtFeldEMail.EvrovanWinContextMenuEnabled = True
         '
         'Label21
         '
@@ -1024,16 +1024,16 @@ Partial Class AdrImport
         Me.txtFeldMobil.Name = "txtFeldMobil"
         Me.txtFeldMobil.Size = New System.Drawing.Size(96, 20)
         Me.txtFeldMobil.TabIndex = 109
-        Me.txtFeldMobil.BelletraDataBoundProzentBox = False
-        Me.txtFeldMobil.BelletraFormatEnabled = False
-        Me.txtFeldMobil.BelletraFormatString = "#,##0.00"
-        Me.txtFeldMobil.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
-        Me.txtFeldMobil.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtFeldMobil.BelletraOnFocusTextSelected = False
-        Me.txtFeldMobil.BelletraProzentAusgabeAktivieren = False
-        Me.txtFeldMobil.BelletraProzentText = "0,00000"
-        Me.txtFeldMobil.BelletraSetDefaultValue = True
-        Me.txtFeldMobil.BelletraWinContextMenuEnabled = True
+        Me.txtFeldMobil.EvrovanDataBoundProzentBox = False
+        Me.txtFeldMobil.EvrovanFormatEnabled = False
+        Me.txtFeldMobil.EvrovanFormatString = "#,##0.00"
+        Me.txtFeldMobil.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtFeldMobil.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtFeldMobil.EvrovanOnFocusTextSelected = False
+        Me.txtFeldMobil.EvrovanProzentAusgabeAktivieren = False
+        Me.txtFeldMobil.EvrovanProzentText = "0,00000"
+        Me.txtFeldMobil.EvrovanSetDefaultValue = True
+        Me.txtFeldMobil.EvrovanWinContextMenuEnabled = True
         '
         'Label22
         '
@@ -1050,16 +1050,16 @@ Partial Class AdrImport
         Me.txtFeldFax.Name = "txtFeldFax"
         Me.txtFeldFax.Size = New System.Drawing.Size(96, 20)
         Me.txtFeldFax.TabIndex = 107
-        Me.txtFeldFax.BelletraDataBoundProzentBox = False
-        Me.txtFeldFax.BelletraFormatEnabled = False
-        Me.txtFeldFax.BelletraFormatString = "#,##0.00"
-        Me.txtFeldFax.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
-        Me.txtFeldFax.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtFeldFax.BelletraOnFocusTextSelected = False
-        Me.txtFeldFax.BelletraProzentAusgabeAktivieren = False
-        Me.txtFeldFax.BelletraProzentText = "0,00000"
-        Me.txtFeldFax.BelletraSetDefaultValue = True
-        Me.txtFeldFax.BelletraWinContextMenuEnabled = True
+        Me.txtFeldFax.EvrovanDataBoundProzentBox = False
+        Me.txtFeldFax.EvrovanFormatEnabled = False
+        Me.txtFeldFax.EvrovanFormatString = "#,##0.00"
+        Me.txtFeldFax.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtFeldFax.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtFeldFax.EvrovanOnFocusTextSelected = False
+        Me.txtFeldFax.EvrovanProzentAusgabeAktivieren = False
+        Me.txtFeldFax.EvrovanProzentText = "0,00000"
+        Me.txtFeldFax.EvrovanSetDefaultValue = True
+        Me.txtFeldFax.EvrovanWinContextMenuEnabled = True
         '
         'Label23
         '
@@ -1076,16 +1076,16 @@ Partial Class AdrImport
         Me.txtFeldTelefon.Name = "txtFeldTelefon"
         Me.txtFeldTelefon.Size = New System.Drawing.Size(96, 20)
         Me.txtFeldTelefon.TabIndex = 105
-        Me.txtFeldTelefon.BelletraDataBoundProzentBox = False
-        Me.txtFeldTelefon.BelletraFormatEnabled = False
-        Me.txtFeldTelefon.BelletraFormatString = "#,##0.00"
-        Me.txtFeldTelefon.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
-        Me.txtFeldTelefon.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtFeldTelefon.BelletraOnFocusTextSelected = False
-        Me.txtFeldTelefon.BelletraProzentAusgabeAktivieren = False
-        Me.txtFeldTelefon.BelletraProzentText = "0,00000"
-        Me.txtFeldTelefon.BelletraSetDefaultValue = True
-        Me.txtFeldTelefon.BelletraWinContextMenuEnabled = True
+        Me.txtFeldTelefon.EvrovanDataBoundProzentBox = False
+        Me.txtFeldTelefon.EvrovanFormatEnabled = False
+        Me.txtFeldTelefon.EvrovanFormatString = "#,##0.00"
+        Me.txtFeldTelefon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtFeldTelefon.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtFeldTelefon.EvrovanOnFocusTextSelected = False
+        Me.txtFeldTelefon.EvrovanProzentAusgabeAktivieren = False
+        Me.txtFeldTelefon.EvrovanProzentText = "0,00000"
+        Me.txtFeldTelefon.EvrovanSetDefaultValue = True
+        Me.txtFeldTelefon.EvrovanWinContextMenuEnabled = True
         '
         'Label25
         '
@@ -1102,16 +1102,16 @@ Partial Class AdrImport
         Me.txtFeldOrt.Name = "txtFeldOrt"
         Me.txtFeldOrt.Size = New System.Drawing.Size(96, 20)
         Me.txtFeldOrt.TabIndex = 103
-        Me.txtFeldOrt.BelletraDataBoundProzentBox = False
-        Me.txtFeldOrt.BelletraFormatEnabled = False
-        Me.txtFeldOrt.BelletraFormatString = "#,##0.00"
-        Me.txtFeldOrt.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
-        Me.txtFeldOrt.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtFeldOrt.BelletraOnFocusTextSelected = False
-        Me.txtFeldOrt.BelletraProzentAusgabeAktivieren = False
-        Me.txtFeldOrt.BelletraProzentText = "0,00000"
-        Me.txtFeldOrt.BelletraSetDefaultValue = True
-        Me.txtFeldOrt.BelletraWinContextMenuEnabled = True
+        Me.txtFeldOrt.EvrovanDataBoundProzentBox = False
+        Me.txtFeldOrt.EvrovanFormatEnabled = False
+        Me.txtFeldOrt.EvrovanFormatString = "#,##0.00"
+        Me.txtFeldOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtFeldOrt.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtFeldOrt.EvrovanOnFocusTextSelected = False
+        Me.txtFeldOrt.EvrovanProzentAusgabeAktivieren = False
+        Me.txtFeldOrt.EvrovanProzentText = "0,00000"
+        Me.txtFeldOrt.EvrovanSetDefaultValue = True
+        Me.txtFeldOrt.EvrovanWinContextMenuEnabled = True
         '
         'Label26
         '
@@ -1128,16 +1128,16 @@ Partial Class AdrImport
         Me.txtFeldPLZ.Name = "txtFeldPLZ"
         Me.txtFeldPLZ.Size = New System.Drawing.Size(96, 20)
         Me.txtFeldPLZ.TabIndex = 101
-        Me.txtFeldPLZ.BelletraDataBoundProzentBox = False
-        Me.txtFeldPLZ.BelletraFormatEnabled = False
-        Me.txtFeldPLZ.BelletraFormatString = "#,##0.00"
-        Me.txtFeldPLZ.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
-        Me.txtFeldPLZ.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtFeldPLZ.BelletraOnFocusTextSelected = False
-        Me.txtFeldPLZ.BelletraProzentAusgabeAktivieren = False
-        Me.txtFeldPLZ.BelletraProzentText = "0,00000"
-        Me.txtFeldPLZ.BelletraSetDefaultValue = True
-        Me.txtFeldPLZ.BelletraWinContextMenuEnabled = True
+        Me.txtFeldPLZ.EvrovanDataBoundProzentBox = False
+        Me.txtFeldPLZ.EvrovanFormatEnabled = False
+        Me.txtFeldPLZ.EvrovanFormatString = "#,##0.00"
+        Me.txtFeldPLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtFeldPLZ.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtFeldPLZ.EvrovanOnFocusTextSelected = False
+        Me.txtFeldPLZ.EvrovanProzentAusgabeAktivieren = False
+        Me.txtFeldPLZ.EvrovanProzentText = "0,00000"
+        Me.txtFeldPLZ.EvrovanSetDefaultValue = True
+        Me.txtFeldPLZ.EvrovanWinContextMenuEnabled = True
         '
         'Label27
         '
@@ -1154,16 +1154,16 @@ Partial Class AdrImport
         Me.txtFeldLand.Name = "txtFeldLand"
         Me.txtFeldLand.Size = New System.Drawing.Size(96, 20)
         Me.txtFeldLand.TabIndex = 99
-        Me.txtFeldLand.BelletraDataBoundProzentBox = False
-        Me.txtFeldLand.BelletraFormatEnabled = False
-        Me.txtFeldLand.BelletraFormatString = "#,##0.00"
-        Me.txtFeldLand.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
-        Me.txtFeldLand.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtFeldLand.BelletraOnFocusTextSelected = False
-        Me.txtFeldLand.BelletraProzentAusgabeAktivieren = False
-        Me.txtFeldLand.BelletraProzentText = "0,00000"
-        Me.txtFeldLand.BelletraSetDefaultValue = True
-        Me.txtFeldLand.BelletraWinContextMenuEnabled = True
+        Me.txtFeldLand.EvrovanDataBoundProzentBox = False
+        Me.txtFeldLand.EvrovanFormatEnabled = False
+        Me.txtFeldLand.EvrovanFormatString = "#,##0.00"
+        Me.txtFeldLand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtFeldLand.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtFeldLand.EvrovanOnFocusTextSelected = False
+        Me.txtFeldLand.EvrovanProzentAusgabeAktivieren = False
+        Me.txtFeldLand.EvrovanProzentText = "0,00000"
+        Me.txtFeldLand.EvrovanSetDefaultValue = True
+        Me.txtFeldLand.EvrovanWinContextMenuEnabled = True
         '
         'Label17
         '
@@ -1180,16 +1180,16 @@ Partial Class AdrImport
         Me.txtFeldStraße.Name = "txtFeldStraße"
         Me.txtFeldStraße.Size = New System.Drawing.Size(96, 20)
         Me.txtFeldStraße.TabIndex = 97
-        Me.txtFeldStraße.BelletraDataBoundProzentBox = False
-        Me.txtFeldStraße.BelletraFormatEnabled = False
-        Me.txtFeldStraße.BelletraFormatString = "#,##0.00"
-        Me.txtFeldStraße.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
-        Me.txtFeldStraße.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtFeldStraße.BelletraOnFocusTextSelected = False
-        Me.txtFeldStraße.BelletraProzentAusgabeAktivieren = False
-        Me.txtFeldStraße.BelletraProzentText = "0,00000"
-        Me.txtFeldStraße.BelletraSetDefaultValue = True
-        Me.txtFeldStraße.BelletraWinContextMenuEnabled = True
+        Me.txtFeldStraße.EvrovanDataBoundProzentBox = False
+        Me.txtFeldStraße.EvrovanFormatEnabled = False
+        Me.txtFeldStraße.EvrovanFormatString = "#,##0.00"
+        Me.txtFeldStraße.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtFeldStraße.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtFeldStraße.EvrovanOnFocusTextSelected = False
+        Me.txtFeldStraße.EvrovanProzentAusgabeAktivieren = False
+        Me.txtFeldStraße.EvrovanProzentText = "0,00000"
+        Me.txtFeldStraße.EvrovanSetDefaultValue = True
+        Me.txtFeldStraße.EvrovanWinContextMenuEnabled = True
         '
         'Label16
         '
@@ -1206,16 +1206,16 @@ Partial Class AdrImport
         Me.txtFeldName3.Name = "txtFeldName3"
         Me.txtFeldName3.Size = New System.Drawing.Size(96, 20)
         Me.txtFeldName3.TabIndex = 95
-        Me.txtFeldName3.BelletraDataBoundProzentBox = False
-        Me.txtFeldName3.BelletraFormatEnabled = False
-        Me.txtFeldName3.BelletraFormatString = "#,##0.00"
-        Me.txtFeldName3.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
-        Me.txtFeldName3.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtFeldName3.BelletraOnFocusTextSelected = False
-        Me.txtFeldName3.BelletraProzentAusgabeAktivieren = False
-        Me.txtFeldName3.BelletraProzentText = "0,00000"
-        Me.txtFeldName3.BelletraSetDefaultValue = True
-        Me.txtFeldName3.BelletraWinContextMenuEnabled = True
+        Me.txtFeldName3.EvrovanDataBoundProzentBox = False
+        Me.txtFeldName3.EvrovanFormatEnabled = False
+        Me.txtFeldName3.EvrovanFormatString = "#,##0.00"
+        Me.txtFeldName3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtFeldName3.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtFeldName3.EvrovanOnFocusTextSelected = False
+        Me.txtFeldName3.EvrovanProzentAusgabeAktivieren = False
+        Me.txtFeldName3.EvrovanProzentText = "0,00000"
+        Me.txtFeldName3.EvrovanSetDefaultValue = True
+        Me.txtFeldName3.EvrovanWinContextMenuEnabled = True
         '
         'Label15
         '
@@ -1232,16 +1232,16 @@ Partial Class AdrImport
         Me.txtFeldName2.Name = "txtFeldName2"
         Me.txtFeldName2.Size = New System.Drawing.Size(96, 20)
         Me.txtFeldName2.TabIndex = 93
-        Me.txtFeldName2.BelletraDataBoundProzentBox = False
-        Me.txtFeldName2.BelletraFormatEnabled = False
-        Me.txtFeldName2.BelletraFormatString = "#,##0.00"
-        Me.txtFeldName2.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
-        Me.txtFeldName2.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtFeldName2.BelletraOnFocusTextSelected = False
-        Me.txtFeldName2.BelletraProzentAusgabeAktivieren = False
-        Me.txtFeldName2.BelletraProzentText = "0,00000"
-        Me.txtFeldName2.BelletraSetDefaultValue = True
-        Me.txtFeldName2.BelletraWinContextMenuEnabled = True
+        Me.txtFeldName2.EvrovanDataBoundProzentBox = False
+        Me.txtFeldName2.EvrovanFormatEnabled = False
+        Me.txtFeldName2.EvrovanFormatString = "#,##0.00"
+        Me.txtFeldName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtFeldName2.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtFeldName2.EvrovanOnFocusTextSelected = False
+        Me.txtFeldName2.EvrovanProzentAusgabeAktivieren = False
+        Me.txtFeldName2.EvrovanProzentText = "0,00000"
+        Me.txtFeldName2.EvrovanSetDefaultValue = True
+        Me.txtFeldName2.EvrovanWinContextMenuEnabled = True
         '
         'Label14
         '
@@ -1258,16 +1258,16 @@ Partial Class AdrImport
         Me.txtFeldName1.Name = "txtFeldName1"
         Me.txtFeldName1.Size = New System.Drawing.Size(96, 20)
         Me.txtFeldName1.TabIndex = 91
-        Me.txtFeldName1.BelletraDataBoundProzentBox = False
-        Me.txtFeldName1.BelletraFormatEnabled = False
-        Me.txtFeldName1.BelletraFormatString = "#,##0.00"
-        Me.txtFeldName1.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
-        Me.txtFeldName1.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtFeldName1.BelletraOnFocusTextSelected = False
-        Me.txtFeldName1.BelletraProzentAusgabeAktivieren = False
-        Me.txtFeldName1.BelletraProzentText = "0,00000"
-        Me.txtFeldName1.BelletraSetDefaultValue = True
-        Me.txtFeldName1.BelletraWinContextMenuEnabled = True
+        Me.txtFeldName1.EvrovanDataBoundProzentBox = False
+        Me.txtFeldName1.EvrovanFormatEnabled = False
+        Me.txtFeldName1.EvrovanFormatString = "#,##0.00"
+        Me.txtFeldName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtFeldName1.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtFeldName1.EvrovanOnFocusTextSelected = False
+        Me.txtFeldName1.EvrovanProzentAusgabeAktivieren = False
+        Me.txtFeldName1.EvrovanProzentText = "0,00000"
+        Me.txtFeldName1.EvrovanSetDefaultValue = True
+        Me.txtFeldName1.EvrovanWinContextMenuEnabled = True
         '
         'Label13
         '
@@ -1284,16 +1284,16 @@ Partial Class AdrImport
         Me.txtFeldAnrede.Name = "txtFeldAnrede"
         Me.txtFeldAnrede.Size = New System.Drawing.Size(96, 20)
         Me.txtFeldAnrede.TabIndex = 89
-        Me.txtFeldAnrede.BelletraDataBoundProzentBox = False
-        Me.txtFeldAnrede.BelletraFormatEnabled = False
-        Me.txtFeldAnrede.BelletraFormatString = "#,##0.00"
-        Me.txtFeldAnrede.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
-        Me.txtFeldAnrede.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtFeldAnrede.BelletraOnFocusTextSelected = False
-        Me.txtFeldAnrede.BelletraProzentAusgabeAktivieren = False
-        Me.txtFeldAnrede.BelletraProzentText = "0,00000"
-        Me.txtFeldAnrede.BelletraSetDefaultValue = True
-        Me.txtFeldAnrede.BelletraWinContextMenuEnabled = True
+        Me.txtFeldAnrede.EvrovanDataBoundProzentBox = False
+        Me.txtFeldAnrede.EvrovanFormatEnabled = False
+        Me.txtFeldAnrede.EvrovanFormatString = "#,##0.00"
+        Me.txtFeldAnrede.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtFeldAnrede.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtFeldAnrede.EvrovanOnFocusTextSelected = False
+        Me.txtFeldAnrede.EvrovanProzentAusgabeAktivieren = False
+        Me.txtFeldAnrede.EvrovanProzentText = "0,00000"
+        Me.txtFeldAnrede.EvrovanSetDefaultValue = True
+        Me.txtFeldAnrede.EvrovanWinContextMenuEnabled = True
         '
         'Label12
         '
@@ -1310,16 +1310,16 @@ Partial Class AdrImport
         Me.txtFeldSuchname.Name = "txtFeldSuchname"
         Me.txtFeldSuchname.Size = New System.Drawing.Size(96, 20)
         Me.txtFeldSuchname.TabIndex = 87
-        Me.txtFeldSuchname.BelletraDataBoundProzentBox = False
-        Me.txtFeldSuchname.BelletraFormatEnabled = False
-        Me.txtFeldSuchname.BelletraFormatString = "#,##0.00"
-        Me.txtFeldSuchname.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
-        Me.txtFeldSuchname.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtFeldSuchname.BelletraOnFocusTextSelected = False
-        Me.txtFeldSuchname.BelletraProzentAusgabeAktivieren = False
-        Me.txtFeldSuchname.BelletraProzentText = "0,00000"
-        Me.txtFeldSuchname.BelletraSetDefaultValue = True
-        Me.txtFeldSuchname.BelletraWinContextMenuEnabled = True
+        Me.txtFeldSuchname.EvrovanDataBoundProzentBox = False
+        Me.txtFeldSuchname.EvrovanFormatEnabled = False
+        Me.txtFeldSuchname.EvrovanFormatString = "#,##0.00"
+        Me.txtFeldSuchname.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtFeldSuchname.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtFeldSuchname.EvrovanOnFocusTextSelected = False
+        Me.txtFeldSuchname.EvrovanProzentAusgabeAktivieren = False
+        Me.txtFeldSuchname.EvrovanProzentText = "0,00000"
+        Me.txtFeldSuchname.EvrovanSetDefaultValue = True
+        Me.txtFeldSuchname.EvrovanWinContextMenuEnabled = True
         '
         'Label11
         '
@@ -1336,16 +1336,16 @@ Partial Class AdrImport
         Me.txtFeldNummer.Name = "txtFeldNummer"
         Me.txtFeldNummer.Size = New System.Drawing.Size(96, 20)
         Me.txtFeldNummer.TabIndex = 85
-        Me.txtFeldNummer.BelletraDataBoundProzentBox = False
-        Me.txtFeldNummer.BelletraFormatEnabled = False
-        Me.txtFeldNummer.BelletraFormatString = "#,##0.00"
-        Me.txtFeldNummer.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
-        Me.txtFeldNummer.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtFeldNummer.BelletraOnFocusTextSelected = False
-        Me.txtFeldNummer.BelletraProzentAusgabeAktivieren = False
-        Me.txtFeldNummer.BelletraProzentText = "0,00000"
-        Me.txtFeldNummer.BelletraSetDefaultValue = True
-        Me.txtFeldNummer.BelletraWinContextMenuEnabled = True
+        Me.txtFeldNummer.EvrovanDataBoundProzentBox = False
+        Me.txtFeldNummer.EvrovanFormatEnabled = False
+        Me.txtFeldNummer.EvrovanFormatString = "#,##0.00"
+        Me.txtFeldNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtFeldNummer.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtFeldNummer.EvrovanOnFocusTextSelected = False
+        Me.txtFeldNummer.EvrovanProzentAusgabeAktivieren = False
+        Me.txtFeldNummer.EvrovanProzentText = "0,00000"
+        Me.txtFeldNummer.EvrovanSetDefaultValue = True
+        Me.txtFeldNummer.EvrovanWinContextMenuEnabled = True
         '
         'Label5
         '
@@ -1407,9 +1407,9 @@ Partial Class AdrImport
         Me.btnDateiVorschau.Belletra_BorderRadius = 0
         Me.btnDateiVorschau.Belletra_BorderSize = 1
         Me.btnDateiVorschau.Belletra_UseCustomFlatDesign = False
-        Me.btnDateiVorschau.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnDateiVorschau.BelletraClickOnEnter = False
-        Me.btnDateiVorschau.BelletraImageKey = "Speichern"
+        Me.btnDateiVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnDateiVorschau.EvrovanClickOnEnter = False
+        Me.btnDateiVorschau.EvrovanImageKey = "Speichern"
         '
         'lblGrdVorschauLeer
         '
@@ -1442,11 +1442,11 @@ Partial Class AdrImport
         Me.grdVorschau.ShowCellToolTips = False
         Me.grdVorschau.Size = New System.Drawing.Size(707, 139)
         Me.grdVorschau.TabIndex = 38
-        Me.grdVorschau.BelletraDGVColsNotInvisible = Nothing
-        Me.grdVorschau.BelletraDGVEditColumns = Nothing
-        Me.grdVorschau.BelletraDGVRegistryKey = ""
-        Me.grdVorschau.BelletraDGVSaveOption = BelleTra.Basis.Controls.BelletraDataGridViewSaveOption.kein
-        Me.grdVorschau.BelletraDGVStyle = True
+        Me.grdVorschau.EvrovanDGVColsNotInvisible = Nothing
+        Me.grdVorschau.EvrovanDGVEditColumns = Nothing
+        Me.grdVorschau.EvrovanDGVRegistryKey = ""
+        Me.grdVorschau.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
+        Me.grdVorschau.EvrovanDGVStyle = True
         '
         'Label20
         '
@@ -1492,16 +1492,16 @@ Partial Class AdrImport
         Me.txtProfilname.Name = "txtProfilname"
         Me.txtProfilname.Size = New System.Drawing.Size(151, 20)
         Me.txtProfilname.TabIndex = 28
-        Me.txtProfilname.BelletraDataBoundProzentBox = False
-        Me.txtProfilname.BelletraFormatEnabled = False
-        Me.txtProfilname.BelletraFormatString = "#,##0.00"
-        Me.txtProfilname.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.txt
-        Me.txtProfilname.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtProfilname.BelletraOnFocusTextSelected = False
-        Me.txtProfilname.BelletraProzentAusgabeAktivieren = False
-        Me.txtProfilname.BelletraProzentText = "0,00000"
-        Me.txtProfilname.BelletraSetDefaultValue = True
-        Me.txtProfilname.BelletraWinContextMenuEnabled = True
+        Me.txtProfilname.EvrovanDataBoundProzentBox = False
+        Me.txtProfilname.EvrovanFormatEnabled = False
+        Me.txtProfilname.EvrovanFormatString = "#,##0.00"
+        Me.txtProfilname.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtProfilname.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtProfilname.EvrovanOnFocusTextSelected = False
+        Me.txtProfilname.EvrovanProzentAusgabeAktivieren = False
+        Me.txtProfilname.EvrovanProzentText = "0,00000"
+        Me.txtProfilname.EvrovanSetDefaultValue = True
+        Me.txtProfilname.EvrovanWinContextMenuEnabled = True
         '
         'Label10
         '
@@ -1561,9 +1561,9 @@ Partial Class AdrImport
         Me.btnNeueDatei.Belletra_BorderRadius = 0
         Me.btnNeueDatei.Belletra_BorderSize = 1
         Me.btnNeueDatei.Belletra_UseCustomFlatDesign = False
-        Me.btnNeueDatei.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnNeueDatei.BelletraClickOnEnter = False
-        Me.btnNeueDatei.BelletraImageKey = Nothing
+        Me.btnNeueDatei.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnNeueDatei.EvrovanClickOnEnter = False
+        Me.btnNeueDatei.EvrovanImageKey = Nothing
         '
         'btnAdressenImportieren
         '
@@ -1587,9 +1587,9 @@ Partial Class AdrImport
         Me.btnAdressenImportieren.Belletra_BorderRadius = 0
         Me.btnAdressenImportieren.Belletra_BorderSize = 1
         Me.btnAdressenImportieren.Belletra_UseCustomFlatDesign = False
-        Me.btnAdressenImportieren.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnAdressenImportieren.BelletraClickOnEnter = False
-        Me.btnAdressenImportieren.BelletraImageKey = Nothing
+        Me.btnAdressenImportieren.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnAdressenImportieren.EvrovanClickOnEnter = False
+        Me.btnAdressenImportieren.EvrovanImageKey = Nothing
         '
         'Label7
         '
@@ -1670,9 +1670,9 @@ Partial Class AdrImport
         Me.btnNummernChecken.Belletra_BorderRadius = 0
         Me.btnNummernChecken.Belletra_BorderSize = 1
         Me.btnNummernChecken.Belletra_UseCustomFlatDesign = False
-        Me.btnNummernChecken.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnNummernChecken.BelletraClickOnEnter = False
-        Me.btnNummernChecken.BelletraImageKey = Nothing
+        Me.btnNummernChecken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnNummernChecken.EvrovanClickOnEnter = False
+        Me.btnNummernChecken.EvrovanImageKey = Nothing
         '
         'AdrImport
         '
@@ -1691,10 +1691,10 @@ Partial Class AdrImport
         Me.MinimumSize = New System.Drawing.Size(660, 521)
         Me.Name = "AdrImport"
         Me.Tag = "SpaltenNormal"
-        Me.BelletraFormAutoBackColorEnabled = False
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = -136
-        Me.BelletraFormModul = BelleTra.Basis.FormsCore.BelletraFormModul.Adressen
+        Me.EvrovanFormAutoBackColorEnabled = False
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = -136
+        Me.EvrovanFormModul = Quatero.Basis.FormsCore.EvrovanFormModul.Adressen
         Me.TabControl.ResumeLayout(False)
         Me.TabImport.ResumeLayout(False)
         Me.TabImport.PerformLayout()

@@ -1,6 +1,6 @@
 Imports BelleTra.Adressen.Allgemein
-Imports BelleTra.Basis.Datentypen
-Imports BelleTra.Basis.Datenbank
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datenbank
 
 ''' <summary>
 ''' Import profile that maps the columns of a delimited file, or fixed character positions of a

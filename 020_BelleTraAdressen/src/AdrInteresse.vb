@@ -1,5 +1,5 @@
 Imports BelleTra.Adressen.Allgemein
-Imports BelleTra.Basis.Datenbank
+Imports Quatero.Basis.Datenbank
 
 ''' <summary>
 ''' Interest category whose pending change is chosen by UpdateFlag, InsertFlag or DeleteFlag and

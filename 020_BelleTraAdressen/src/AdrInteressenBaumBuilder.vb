@@ -1,9 +1,9 @@
 Imports BelleTra.Adressen.Allgemein
 Imports System.Windows.Forms
-Imports Belletra.Basis
-Imports Belletra.Basis.Controls
+Imports Quatero.Basis
+Imports Quatero.Controls
 Imports Belletra.Basis.Events
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis.Registry
 
 Public Class AdrInteressenBaumBuilder
 
@@ -135,7 +135,7 @@ Public Class AdrInteressenBaumBuilder
             Try
                 ' The branch module is loaded by assembly name at run time. If it is missing,
                 ' the code goes to the Catch below.
-                Dim ClassLoader As New Belletra.Basis.Datentypen.ClassLoader("Belletra.Filialmodul2.Events, Version=1.0.0.0, Culture=neutral")
+                Dim ClassLoader As New Quatero.Basis.Datentypen.ClassLoader("Belletra.Filialmodul2.Events, Version=1.0.0.0, Culture=neutral")
                 Dim EventStarter As Interfaces.IBelletraFilialmodul = TryCast(ClassLoader.GetInstanceByName("EventStarter"), Interfaces.IBelletraFilialmodul)
                 If Not EventStarter Is Nothing Then
                     EventStarter.SendeEinzelneAdresseInteressenDaten(m_Adr.Nummer, m_Adr.Gruppe)

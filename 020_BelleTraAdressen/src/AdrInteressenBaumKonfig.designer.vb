@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class AdrInteressenBaumKonfig
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -22,14 +22,14 @@ Partial Class AdrInteressenBaumKonfig
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrInteressenBaumKonfig))
         Me.trvInteressen = New System.Windows.Forms.TreeView()
-        Me.btnSpeichern = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnAbbrechen = New Belletra.Basis.Controls.BelletraButton()
-        Me.NavMenü = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
-        Me.btnPunktDazu = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.btnUnterPunktDazu = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
+        Me.btnSpeichern = New Quatero.Controls.EvrovanButton()
+        Me.btnAbbrechen = New Quatero.Controls.EvrovanButton()
+        Me.NavMenü = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
+        Me.btnPunktDazu = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.btnUnterPunktDazu = New Quatero.Controls.EvrovanSmallToolStripButton()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.btnUmbenennen = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.btnLöschen = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
+        Me.btnUmbenennen = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.btnLöschen = New Quatero.Controls.EvrovanSmallToolStripButton()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         CType(Me.NavMenü, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.NavMenü.SuspendLayout()
@@ -67,9 +67,9 @@ Partial Class AdrInteressenBaumKonfig
         Me.btnSpeichern.Belletra_BorderRadius = 0
         Me.btnSpeichern.Belletra_BorderSize = 1
         Me.btnSpeichern.Belletra_UseCustomFlatDesign = False
-        Me.btnSpeichern.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.StandardButton
-        Me.btnSpeichern.BelletraClickOnEnter = False
-        Me.btnSpeichern.BelletraImageKey = Nothing
+        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnSpeichern.EvrovanClickOnEnter = False
+        Me.btnSpeichern.EvrovanImageKey = Nothing
         '
         'btnAbbrechen
         '
@@ -91,9 +91,9 @@ Partial Class AdrInteressenBaumKonfig
         Me.btnAbbrechen.Belletra_BorderRadius = 0
         Me.btnAbbrechen.Belletra_BorderSize = 1
         Me.btnAbbrechen.Belletra_UseCustomFlatDesign = False
-        Me.btnAbbrechen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.StandardButton
-        Me.btnAbbrechen.BelletraClickOnEnter = False
-        Me.btnAbbrechen.BelletraImageKey = Nothing
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnAbbrechen.EvrovanClickOnEnter = False
+        Me.btnAbbrechen.EvrovanImageKey = Nothing
         '
         'NavMenü
         '
@@ -126,7 +126,7 @@ Partial Class AdrInteressenBaumKonfig
         Me.btnPunktDazu.Name = "btnPunktDazu"
         Me.btnPunktDazu.Size = New System.Drawing.Size(23, 22)
         Me.btnPunktDazu.Text = "Punkt hinzufügen"
-        Me.btnPunktDazu.BelletraImageKey = "Plus"
+        Me.btnPunktDazu.EvrovanImageKey = "Plus"
         '
         'btnUnterPunktDazu
         '
@@ -136,7 +136,7 @@ Partial Class AdrInteressenBaumKonfig
         Me.btnUnterPunktDazu.Name = "btnUnterPunktDazu"
         Me.btnUnterPunktDazu.Size = New System.Drawing.Size(23, 22)
         Me.btnUnterPunktDazu.Text = "Unterpunkt hinzufügen"
-        Me.btnUnterPunktDazu.BelletraImageKey = "PlusUntermenu"
+        Me.btnUnterPunktDazu.EvrovanImageKey = "PlusUntermenu"
         '
         'BindingNavigatorSeparator2
         '
@@ -150,7 +150,7 @@ Partial Class AdrInteressenBaumKonfig
         Me.btnUmbenennen.Name = "btnUmbenennen"
         Me.btnUmbenennen.Size = New System.Drawing.Size(83, 22)
         Me.btnUmbenennen.Text = "Umbenennen"
-        Me.btnUmbenennen.BelletraImageKey = ""
+        Me.btnUmbenennen.EvrovanImageKey = ""
         '
         'btnLöschen
         '
@@ -160,7 +160,7 @@ Partial Class AdrInteressenBaumKonfig
         Me.btnLöschen.Name = "btnLöschen"
         Me.btnLöschen.Size = New System.Drawing.Size(23, 22)
         Me.btnLöschen.Text = "Löschen"
-        Me.btnLöschen.BelletraImageKey = "Minus"
+        Me.btnLöschen.EvrovanImageKey = "Minus"
         '
         'AdrInteressenBaumKonfig
         '
@@ -173,8 +173,8 @@ Partial Class AdrInteressenBaumKonfig
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "AdrInteressenBaumKonfig"
         Me.Text = "Interessenbaum Konfiguration"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         CType(Me.NavMenü, System.ComponentModel.ISupportInitialize).EndInit()
         Me.NavMenü.ResumeLayout(False)
         Me.NavMenü.PerformLayout()
@@ -183,13 +183,13 @@ Partial Class AdrInteressenBaumKonfig
     End Sub
 
     Friend WithEvents trvInteressen As System.Windows.Forms.TreeView
-    Friend WithEvents btnSpeichern As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnAbbrechen As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents NavMenü As Belletra.Basis.Controls.BelletraBindingNavigator
-    Friend WithEvents btnUnterPunktDazu As Belletra.Basis.Controls.BelletraSmallToolStripButton
-    Friend WithEvents btnLöschen As Belletra.Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents btnSpeichern As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnAbbrechen As Quatero.Controls.EvrovanButton
+    Friend WithEvents NavMenü As Quatero.Controls.EvrovanBindingNavigator
+    Friend WithEvents btnUnterPunktDazu As Quatero.Controls.EvrovanSmallToolStripButton
+    Friend WithEvents btnLöschen As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents btnPunktDazu As Belletra.Basis.Controls.BelletraSmallToolStripButton
-    Friend WithEvents btnUmbenennen As Belletra.Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents btnPunktDazu As Quatero.Controls.EvrovanSmallToolStripButton
+    Friend WithEvents btnUmbenennen As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
 End Class

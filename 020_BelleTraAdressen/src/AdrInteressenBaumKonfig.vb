@@ -1,7 +1,7 @@
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Forms
 
 Public Class AdrInteressenBaumKonfig
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
 
 #Region "Konstante"
@@ -155,14 +155,14 @@ Public Class AdrInteressenBaumKonfig
         Dim newNode As System.Windows.Forms.TreeNode
         If trvInteressen.SelectedNode IsNot Nothing Then
 
-            Dim eb As New BelletraEingabeBox("Bezeichnung", "Interesse anlegen", "")
+            Dim eb As New EvrovanEingabeBox("Bezeichnung", "Interesse anlegen", "")
             ' Input is capped at MAX_BEZEICHNUNG_ADRESSE characters, as in every entry box of this
             ' dialog.
             eb.EingabeFeld.MaxLength = MAX_BEZEICHNUNG_ADRESSE
             eb.ShowDialog()
-            Dim EingabeString As String = Belletra.Basis.Datentypen.UtilString.NZ(eb.Result)
+            Dim EingabeString As String = Quatero.Basis.Datentypen.UtilString.NZ(eb.Result)
 
-            If Not Belletra.Basis.Datentypen.UtilString.IsStringLeer(EingabeString) Then
+            If Not Quatero.Basis.Datentypen.UtilString.IsStringLeer(EingabeString) Then
                 Dim theParentNode As System.Windows.Forms.TreeNode = trvInteressen.SelectedNode.Parent
                 If theParentNode Is Nothing Then
                     ' New nodes are recognised by Tag "Added", not by this key. The sibling goes
@@ -190,12 +190,12 @@ Public Class AdrInteressenBaumKonfig
 
             Else
 
-                Dim eb As New Belletra.Basis.Forms.BelletraEingabeBox("Bezeichnung", "Interesse anlegen", "")
+                Dim eb As New Quatero.Basis.Forms.EvrovanEingabeBox("Bezeichnung", "Interesse anlegen", "")
                 eb.EingabeFeld.MaxLength = MAX_BEZEICHNUNG_ADRESSE
                 eb.ShowDialog()
-                Dim EingabeString As String = Belletra.Basis.Datentypen.UtilString.NZ(eb.Result)
+                Dim EingabeString As String = Quatero.Basis.Datentypen.UtilString.NZ(eb.Result)
 
-                If Not Belletra.Basis.Datentypen.UtilString.IsStringLeer(EingabeString) Then
+                If Not Quatero.Basis.Datentypen.UtilString.IsStringLeer(EingabeString) Then
                     Dim tmpNode As System.Windows.Forms.TreeNode
 
                     ' The new child goes first among the children. Expanding the parent keeps it
@@ -213,12 +213,12 @@ Public Class AdrInteressenBaumKonfig
     Private Sub HauptpunktDazu()
         Dim newNode As System.Windows.Forms.TreeNode
 
-        Dim eb As New Belletra.Basis.Forms.BelletraEingabeBox("Bezeichnung", "Interesse anlegen", "")
+        Dim eb As New Quatero.Basis.Forms.EvrovanEingabeBox("Bezeichnung", "Interesse anlegen", "")
         eb.EingabeFeld.MaxLength = MAX_BEZEICHNUNG_ADRESSE
         eb.ShowDialog()
-        Dim EingabeString As String = Belletra.Basis.Datentypen.UtilString.NZ(eb.Result)
+        Dim EingabeString As String = Quatero.Basis.Datentypen.UtilString.NZ(eb.Result)
 
-        If Not Belletra.Basis.Datentypen.UtilString.IsStringLeer(EingabeString) Then
+        If Not Quatero.Basis.Datentypen.UtilString.IsStringLeer(EingabeString) Then
             ' A main point always goes to the top of the root list.
             newNode = trvInteressen.Nodes.Insert(0, "ID" & m_NeuIDCount - 1, EingabeString)
             newNode.Tag = "Added"
@@ -229,12 +229,12 @@ Public Class AdrInteressenBaumKonfig
     Private Sub PunktUmbenennen()
         If trvInteressen.SelectedNode IsNot Nothing Then
 
-            Dim eb As New Belletra.Basis.Forms.BelletraEingabeBox("Bezeichnung", "Interesse Umbennenen", "")
+            Dim eb As New Quatero.Basis.Forms.EvrovanEingabeBox("Bezeichnung", "Interesse Umbennenen", "")
             eb.EingabeFeld.MaxLength = MAX_BEZEICHNUNG_ADRESSE
             eb.EingabeFeld.Text = Me.trvInteressen.SelectedNode.Text
             eb.ShowDialog()
 
-            If Not Belletra.Basis.Datentypen.UtilString.IsStringLeer(eb.Result) Then
+            If Not Quatero.Basis.Datentypen.UtilString.IsStringLeer(eb.Result) Then
                 ' The collection entry is changed at once and written on save; the node Name is
                 ' the key into m_InteressColl.
                 Me.m_InteressColl(trvInteressen.SelectedNode.Name).UpdateFlag = True
@@ -248,7 +248,7 @@ Public Class AdrInteressenBaumKonfig
 
     Private Sub PunktLöschen(Optional ByVal NodeToDelete As System.Windows.Forms.TreeNode = Nothing, Optional ByVal RekursivAufruf As Boolean = False)
         If Not RekursivAufruf Then
-            If Belletra.Basis.Forms.BelletraMsgBox.Show("Dieser Vorgang hat Auswirkungen auf alle Adressdaten. Wirklich löschen?", Belletra.Basis.Forms.BelletraMsgBoxStyle.JaNein, "Löschen", "Nicht löschen", "AdrBaumKonfig", "Löschen", "Achtung") <> Belletra.Basis.Forms.BelletraMsgBoxResult.Ja Then Return
+            If Quatero.Basis.Forms.EvrovanMsgBox.Show("Dieser Vorgang hat Auswirkungen auf alle Adressdaten. Wirklich löschen?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Nicht löschen", "AdrBaumKonfig", "Löschen", "Achtung") <> Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then Return
         End If
 
         If NodeToDelete Is Nothing Then
@@ -295,7 +295,7 @@ Public Class AdrInteressenBaumKonfig
         For Each nNode As System.Windows.Forms.TreeNode In trvInteressen.Nodes
             ' Root IDs are incremented before use, so the first root node gets the successor of
             ' "00".
-            nodePos = Belletra.Basis.Datentypen.UtilString.IncString(nodePos)
+            nodePos = Quatero.Basis.Datentypen.UtilString.IncString(nodePos)
             'Checken ob es sich um einen neuen Knoten handelt
             If nNode.Tag = "Added" Then
                 'neues Interesse anlegen
@@ -328,7 +328,7 @@ Public Class AdrInteressenBaumKonfig
             If goeNode.DeleteFlag = True Then
                 ' Deleted entries get IDs that continue the top-level counter after the last root
                 ' node, not a tree position.
-                nodePos = Belletra.Basis.Datentypen.UtilString.IncString(nodePos)
+                nodePos = Quatero.Basis.Datentypen.UtilString.IncString(nodePos)
                 goeNode.InteressenId = nodePos
                 tmpInteressenColl.Add(goeNode)
             End If
@@ -345,7 +345,7 @@ Public Class AdrInteressenBaumKonfig
 
             'Neues Filialmodul initialisieren
             Try
-                Dim classLoader As New Belletra.Basis.Datentypen.ClassLoader("Belletra.Filialmodul2.Events, Version=1.0.0.0, Culture=neutral")
+                Dim classLoader As New Quatero.Basis.Datentypen.ClassLoader("Belletra.Filialmodul2.Events, Version=1.0.0.0, Culture=neutral")
                 Dim Filialloader As Belletra.Basis.Interfaces.IBelletraFilialmodul = TryCast(classLoader.GetInstanceByName("EventStarter"), Belletra.Basis.Interfaces.IBelletraFilialmodul)
 
                 If Filialloader IsNot Nothing Then
@@ -369,7 +369,7 @@ Public Class AdrInteressenBaumKonfig
         Dim tmpInt As AdrInteresse
         'Knoten rekursiv holen und anderst Speichern
         For Each nSubNode As System.Windows.Forms.TreeNode In nNode.Nodes
-            nodePos = Belletra.Basis.Datentypen.UtilString.IncString(nodePos)
+            nodePos = Quatero.Basis.Datentypen.UtilString.IncString(nodePos)
             'Checken ob es sich um einen neuen Knoten handelt
             If nSubNode.Tag = "Added" Then
                 'neues Interesse anlegen

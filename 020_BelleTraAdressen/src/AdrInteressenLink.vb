@@ -1,4 +1,4 @@
-Imports BelleTra.Basis
+Imports Quatero.Basis
 Imports System.Data.OleDb
 Imports BelleTra.Adressen.Allgemein
 
@@ -20,7 +20,7 @@ Public Class AdrInteressenLink
     ''' because later ID changes find the links only through AdrInterBezID.
     ''' </summary>
     Public Sub Anlegen()
-        Dim tmpInsert As New Basis.Datenbank.SqlShortInsert("AdressenInteressen Neu")
+        Dim tmpInsert As New Quatero.Basis.Datenbank.SqlShortInsert("AdressenInteressen Neu")
         tmpInsert.AddFeldWithValue("AdrGruppe", AdrGruppe)
         tmpInsert.AddFeldWithValue("AdrNr", AdrNummer)
         tmpInsert.AddFeldWithValue("InteressenID", InteressenID)

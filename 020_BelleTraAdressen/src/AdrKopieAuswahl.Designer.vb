@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrKopieAuswahl
-    Inherits Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -30,8 +30,8 @@ Partial Class AdrKopieAuswahl
         Me.chkNotizen = New System.Windows.Forms.CheckBox()
         Me.chkSelektion = New System.Windows.Forms.CheckBox()
         Me.chkKontakte = New System.Windows.Forms.CheckBox()
-        Me.btnKopieren = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnAbbrechen = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnKopieren = New Quatero.Controls.EvrovanButton()
+        Me.btnAbbrechen = New Quatero.Controls.EvrovanButton()
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -134,9 +134,9 @@ Partial Class AdrKopieAuswahl
         Me.btnKopieren.Belletra_BorderRadius = 3
         Me.btnKopieren.Belletra_BorderSize = 1
         Me.btnKopieren.Belletra_UseCustomFlatDesign = False
-        Me.btnKopieren.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnKopieren.BelletraClickOnEnter = False
-        Me.btnKopieren.BelletraImageKey = ""
+        Me.btnKopieren.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnKopieren.EvrovanClickOnEnter = False
+        Me.btnKopieren.EvrovanImageKey = ""
         '
         'btnAbbrechen
         '
@@ -159,9 +159,9 @@ Partial Class AdrKopieAuswahl
         Me.btnAbbrechen.Belletra_BorderRadius = 0
         Me.btnAbbrechen.Belletra_BorderSize = 1
         Me.btnAbbrechen.Belletra_UseCustomFlatDesign = False
-        Me.btnAbbrechen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnAbbrechen.BelletraClickOnEnter = False
-        Me.btnAbbrechen.BelletraImageKey = ""
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnAbbrechen.EvrovanClickOnEnter = False
+        Me.btnAbbrechen.EvrovanImageKey = ""
         '
         'AdrKopieAuswahl
         '
@@ -177,16 +177,16 @@ Partial Class AdrKopieAuswahl
         Me.MinimizeBox = False
         Me.Name = "AdrKopieAuswahl"
         Me.Text = "Adresse kopieren"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.ResumeLayout(False)
 
     End Sub
     Friend WithEvents GroupBox1 As GroupBox
-    Friend WithEvents btnKopieren As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnAbbrechen As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnKopieren As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnAbbrechen As Quatero.Controls.EvrovanButton
     Friend WithEvents chkHyperlinks As CheckBox
     Friend WithEvents chkInteressen As CheckBox
     Friend WithEvents chkNotizen As CheckBox

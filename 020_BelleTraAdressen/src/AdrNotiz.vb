@@ -1,4 +1,4 @@
-Imports BelleTra.Basis.Datenbank
+Imports Quatero.Basis.Datenbank
 
 Public Class AdrNotiz
     Public Sub New()

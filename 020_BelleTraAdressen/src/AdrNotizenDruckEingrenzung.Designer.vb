@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrNotizenDruckEingrenzung
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -23,22 +23,22 @@ Partial Class AdrNotizenDruckEingrenzung
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrNotizenDruckEingrenzung))
-        Me.btnDrucken = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnVorschau = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnAbbrechen = New Belletra.Basis.Controls.BelletraButton()
-        Me.BelletraGroupBox1 = New Belletra.Basis.Controls.BelletraGroupBox()
-        Me.tbxBearbeiter = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.ctlWiedervorlageDatum = New Belletra.Controls.ctlEingrenzDatumVonBis()
-        Me.dtpWiedervorlageBis = New Belletra.Controls.BelletraDateTimePicker()
-        Me.dtpWiedervorlageVon = New Belletra.Controls.BelletraDateTimePicker()
+        Me.btnDrucken = New Quatero.Controls.EvrovanButton()
+        Me.btnVorschau = New Quatero.Controls.EvrovanButton()
+        Me.btnAbbrechen = New Quatero.Controls.EvrovanButton()
+        Me.BelletraGroupBox1 = New Quatero.Controls.EvrovanGroupBox()
+        Me.tbxBearbeiter = New Quatero.Controls.EvrovanTextBox()
+        Me.ctlWiedervorlageDatum = New Quatero.Controls.ctlEingrenzDatumVonBis()
+        Me.dtpWiedervorlageBis = New Quatero.Controls.EvrovanDateTimePicker()
+        Me.dtpWiedervorlageVon = New Quatero.Controls.EvrovanDateTimePicker()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.ctlErfassungsDatum = New Belletra.Controls.ctlEingrenzDatumVonBis()
-        Me.dtpErfassungsDatumBis = New Belletra.Controls.BelletraDateTimePicker()
-        Me.dtpErfassungsDatumVon = New Belletra.Controls.BelletraDateTimePicker()
+        Me.ctlErfassungsDatum = New Quatero.Controls.ctlEingrenzDatumVonBis()
+        Me.dtpErfassungsDatumBis = New Quatero.Controls.EvrovanDateTimePicker()
+        Me.dtpErfassungsDatumVon = New Quatero.Controls.EvrovanDateTimePicker()
         Me.Label13 = New System.Windows.Forms.Label()
-        Me.BelletraLabel4 = New Belletra.Basis.Controls.BelletraLabel()
-        Me.BelletraLabel3 = New Belletra.Basis.Controls.BelletraLabel()
-        Me.BelletraLabel2 = New Belletra.Basis.Controls.BelletraLabel()
+        Me.BelletraLabel4 = New Quatero.Controls.EvrovanLabel()
+        Me.BelletraLabel3 = New Quatero.Controls.EvrovanLabel()
+        Me.BelletraLabel2 = New Quatero.Controls.EvrovanLabel()
         Me.BelletraGroupBox1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -66,9 +66,9 @@ Partial Class AdrNotizenDruckEingrenzung
         Me.btnDrucken.Belletra_BorderRadius = 0
         Me.btnDrucken.Belletra_BorderSize = 1
         Me.btnDrucken.Belletra_UseCustomFlatDesign = False
-        Me.btnDrucken.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnDrucken.BelletraClickOnEnter = False
-        Me.btnDrucken.BelletraImageKey = "Drucken"
+        Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnDrucken.EvrovanClickOnEnter = False
+        Me.btnDrucken.EvrovanImageKey = "Drucken"
         '
         'btnVorschau
         '
@@ -94,9 +94,9 @@ Partial Class AdrNotizenDruckEingrenzung
         Me.btnVorschau.Belletra_BorderRadius = 0
         Me.btnVorschau.Belletra_BorderSize = 1
         Me.btnVorschau.Belletra_UseCustomFlatDesign = False
-        Me.btnVorschau.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnVorschau.BelletraClickOnEnter = False
-        Me.btnVorschau.BelletraImageKey = "Vorschau"
+        Me.btnVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnVorschau.EvrovanClickOnEnter = False
+        Me.btnVorschau.EvrovanImageKey = "Vorschau"
         '
         'btnAbbrechen
         '
@@ -120,9 +120,9 @@ Partial Class AdrNotizenDruckEingrenzung
         Me.btnAbbrechen.Belletra_BorderRadius = 0
         Me.btnAbbrechen.Belletra_BorderSize = 1
         Me.btnAbbrechen.Belletra_UseCustomFlatDesign = False
-        Me.btnAbbrechen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Klein
-        Me.btnAbbrechen.BelletraClickOnEnter = False
-        Me.btnAbbrechen.BelletraImageKey = "Drucken"
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnAbbrechen.EvrovanClickOnEnter = False
+        Me.btnAbbrechen.EvrovanImageKey = "Drucken"
         '
         'BelletraGroupBox1
         '
@@ -147,7 +147,7 @@ Partial Class AdrNotizenDruckEingrenzung
         Me.BelletraGroupBox1.TabIndex = 3
         Me.BelletraGroupBox1.TabStop = False
         Me.BelletraGroupBox1.Text = "Eingrenzung"
-        Me.BelletraGroupBox1.BelletraScalingEnabled = True
+        Me.BelletraGroupBox1.EvrovanScalingEnabled = True
         '
         'tbxBearbeiter
         '
@@ -155,16 +155,16 @@ Partial Class AdrNotizenDruckEingrenzung
         Me.tbxBearbeiter.Name = "tbxBearbeiter"
         Me.tbxBearbeiter.Size = New System.Drawing.Size(121, 20)
         Me.tbxBearbeiter.TabIndex = 65
-        Me.tbxBearbeiter.BelletraDataBoundProzentBox = False
-        Me.tbxBearbeiter.BelletraFormatEnabled = False
-        Me.tbxBearbeiter.BelletraFormatString = "#,##0.00"
-        Me.tbxBearbeiter.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Standard
-        Me.tbxBearbeiter.BelletraOnFocusCursorOnTextEnd = False
-        Me.tbxBearbeiter.BelletraOnFocusTextSelected = False
-        Me.tbxBearbeiter.BelletraProzentAusgabeAktivieren = False
-        Me.tbxBearbeiter.BelletraProzentText = "0,00000"
-        Me.tbxBearbeiter.BelletraSetDefaultValue = True
-        Me.tbxBearbeiter.BelletraWinContextMenuEnabled = True
+        Me.tbxBearbeiter.EvrovanDataBoundProzentBox = False
+        Me.tbxBearbeiter.EvrovanFormatEnabled = False
+        Me.tbxBearbeiter.EvrovanFormatString = "#,##0.00"
+        Me.tbxBearbeiter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.tbxBearbeiter.EvrovanOnFocusCursorOnTextEnd = False
+        Me.tbxBearbeiter.EvrovanOnFocusTextSelected = False
+        Me.tbxBearbeiter.EvrovanProzentAusgabeAktivieren = False
+        Me.tbxBearbeiter.EvrovanProzentText = "0,00000"
+        Me.tbxBearbeiter.EvrovanSetDefaultValue = True
+        Me.tbxBearbeiter.EvrovanWinContextMenuEnabled = True
         '
         'ctlWiedervorlageDatum
         '
@@ -187,7 +187,7 @@ Partial Class AdrNotizenDruckEingrenzung
         Me.dtpWiedervorlageBis.TabIndex = 62
         Me.dtpWiedervorlageBis.Value = New Date(2022, 11, 21, 0, 0, 0, 0)
         Me.dtpWiedervorlageBis.ValueChangedCallback = Nothing
-        Me.dtpWiedervorlageBis.BelletraDateTimePickerLevel = Belletra.Controls.BelletraDateTimePicker.BelletraDateTimeLevel.Standard
+        Me.dtpWiedervorlageBis.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Standard
         '
         'dtpWiedervorlageVon
         '
@@ -199,7 +199,7 @@ Partial Class AdrNotizenDruckEingrenzung
         Me.dtpWiedervorlageVon.TabIndex = 61
         Me.dtpWiedervorlageVon.Value = New Date(2022, 11, 21, 0, 0, 0, 0)
         Me.dtpWiedervorlageVon.ValueChangedCallback = Nothing
-        Me.dtpWiedervorlageVon.BelletraDateTimePickerLevel = Belletra.Controls.BelletraDateTimePicker.BelletraDateTimeLevel.Standard
+        Me.dtpWiedervorlageVon.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Standard
         '
         'Label1
         '
@@ -231,7 +231,7 @@ Partial Class AdrNotizenDruckEingrenzung
         Me.dtpErfassungsDatumBis.TabIndex = 57
         Me.dtpErfassungsDatumBis.Value = New Date(2022, 11, 21, 0, 0, 0, 0)
         Me.dtpErfassungsDatumBis.ValueChangedCallback = Nothing
-        Me.dtpErfassungsDatumBis.BelletraDateTimePickerLevel = Belletra.Controls.BelletraDateTimePicker.BelletraDateTimeLevel.Standard
+        Me.dtpErfassungsDatumBis.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Standard
         '
         'dtpErfassungsDatumVon
         '
@@ -243,7 +243,7 @@ Partial Class AdrNotizenDruckEingrenzung
         Me.dtpErfassungsDatumVon.TabIndex = 56
         Me.dtpErfassungsDatumVon.Value = New Date(2022, 11, 21, 0, 0, 0, 0)
         Me.dtpErfassungsDatumVon.ValueChangedCallback = Nothing
-        Me.dtpErfassungsDatumVon.BelletraDateTimePickerLevel = Belletra.Controls.BelletraDateTimePicker.BelletraDateTimeLevel.Standard
+        Me.dtpErfassungsDatumVon.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Standard
         '
         'Label13
         '
@@ -262,7 +262,7 @@ Partial Class AdrNotizenDruckEingrenzung
         Me.BelletraLabel4.Size = New System.Drawing.Size(76, 13)
         Me.BelletraLabel4.TabIndex = 3
         Me.BelletraLabel4.Text = "Wiedervorlage"
-        Me.BelletraLabel4.BelletraWährungAnzeigen = False
+        Me.BelletraLabel4.EvrovanWährungAnzeigen = False
         '
         'BelletraLabel3
         '
@@ -272,7 +272,7 @@ Partial Class AdrNotizenDruckEingrenzung
         Me.BelletraLabel3.Size = New System.Drawing.Size(88, 13)
         Me.BelletraLabel3.TabIndex = 2
         Me.BelletraLabel3.Text = "Erfassungsdatum"
-        Me.BelletraLabel3.BelletraWährungAnzeigen = False
+        Me.BelletraLabel3.EvrovanWährungAnzeigen = False
         '
         'BelletraLabel2
         '
@@ -282,7 +282,7 @@ Partial Class AdrNotizenDruckEingrenzung
         Me.BelletraLabel2.Size = New System.Drawing.Size(55, 13)
         Me.BelletraLabel2.TabIndex = 1
         Me.BelletraLabel2.Text = "Bearbeiter"
-        Me.BelletraLabel2.BelletraWährungAnzeigen = False
+        Me.BelletraLabel2.EvrovanWährungAnzeigen = False
         '
         'AdrNotizenDruckEingrenzung
         '
@@ -299,28 +299,28 @@ Partial Class AdrNotizenDruckEingrenzung
         Me.MinimizeBox = False
         Me.Name = "AdrNotizenDruckEingrenzung"
         Me.Text = "Tagesliste drucken"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.BelletraGroupBox1.ResumeLayout(False)
         Me.BelletraGroupBox1.PerformLayout()
         Me.ResumeLayout(False)
 
     End Sub
 
-    Friend WithEvents btnDrucken As Basis.Controls.BelletraButton
-    Friend WithEvents btnVorschau As Basis.Controls.BelletraButton
-    Friend WithEvents btnAbbrechen As Basis.Controls.BelletraButton
-    Friend WithEvents BelletraGroupBox1 As Basis.Controls.BelletraGroupBox
-    Friend WithEvents BelletraLabel4 As Basis.Controls.BelletraLabel
-    Friend WithEvents BelletraLabel3 As Basis.Controls.BelletraLabel
-    Friend WithEvents BelletraLabel2 As Basis.Controls.BelletraLabel
-    Friend WithEvents ctlErfassungsDatum As Controls.ctlEingrenzDatumVonBis
-    Friend WithEvents dtpErfassungsDatumBis As Controls.BelletraDateTimePicker
-    Friend WithEvents dtpErfassungsDatumVon As Controls.BelletraDateTimePicker
+    Friend WithEvents btnDrucken As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnVorschau As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnAbbrechen As Quatero.Controls.EvrovanButton
+    Friend WithEvents BelletraGroupBox1 As Quatero.Controls.EvrovanGroupBox
+    Friend WithEvents BelletraLabel4 As Quatero.Controls.EvrovanLabel
+    Friend WithEvents BelletraLabel3 As Quatero.Controls.EvrovanLabel
+    Friend WithEvents BelletraLabel2 As Quatero.Controls.EvrovanLabel
+    Friend WithEvents ctlErfassungsDatum As Quatero.Controls.ctlEingrenzDatumVonBis
+    Friend WithEvents dtpErfassungsDatumBis As Quatero.Controls.EvrovanDateTimePicker
+    Friend WithEvents dtpErfassungsDatumVon As Quatero.Controls.EvrovanDateTimePicker
     Friend WithEvents Label13 As Label
-    Friend WithEvents ctlWiedervorlageDatum As Controls.ctlEingrenzDatumVonBis
-    Friend WithEvents dtpWiedervorlageBis As Controls.BelletraDateTimePicker
-    Friend WithEvents dtpWiedervorlageVon As Controls.BelletraDateTimePicker
+    Friend WithEvents ctlWiedervorlageDatum As Quatero.Controls.ctlEingrenzDatumVonBis
+    Friend WithEvents dtpWiedervorlageBis As Quatero.Controls.EvrovanDateTimePicker
+    Friend WithEvents dtpWiedervorlageVon As Quatero.Controls.EvrovanDateTimePicker
     Friend WithEvents Label1 As Label
-    Friend WithEvents tbxBearbeiter As Basis.Controls.BelletraTextBox
+    Friend WithEvents tbxBearbeiter As Quatero.Controls.EvrovanTextBox
 End Class

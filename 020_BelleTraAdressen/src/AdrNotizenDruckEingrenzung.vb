@@ -1,5 +1,5 @@
 Public Class AdrNotizenDruckEingrenzung
-    Inherits Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     Private Sub AdrNotizenDruckEingrenzung_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         LoadFormular()
@@ -40,7 +40,7 @@ Public Class AdrNotizenDruckEingrenzung
     Private Sub DruckFilterSetzen()
         Me.DruckFilter = New AdrDrucken.NotizDruckFilter(False, True, "")
 
-        Dim eingrenz As Basis.Datentypen.DateRange
+        Dim eingrenz As Quatero.Basis.Datentypen.DateRange
 
         eingrenz = Me.ctlErfassungsDatum.GetEingrenzung
         Me.DruckFilter.ErfassungsDatumVon = eingrenz.Von
@@ -51,7 +51,7 @@ Public Class AdrNotizenDruckEingrenzung
         Me.DruckFilter.WiedervorlageDatumBis = eingrenz.Bis
 
         ' A blank Bearbeiter field leaves Sachbearbeiter at the constructor's default.
-        If Basis.Datentypen.UtilString.IsStringLeer(Me.tbxBearbeiter.Text) = False Then
+        If Quatero.Basis.Datentypen.UtilString.IsStringLeer(Me.tbxBearbeiter.Text) = False Then
             Me.DruckFilter.Sachbearbeiter = Me.tbxBearbeiter.Text
         End If
 

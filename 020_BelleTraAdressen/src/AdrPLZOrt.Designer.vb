@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class AdrPLZOrt
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -23,16 +23,16 @@ Partial Class AdrPLZOrt
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrPLZOrt))
-        Me.btnOK = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnAbbrechen = New Belletra.Basis.Controls.BelletraButton()
-        Me.grdPLZ = New Belletra.Basis.Controls.BelletraDataGridView()
-        Me.btnSuchen = New Belletra.Basis.Controls.BelletraButton()
-        Me.txtPLZ = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.BelletraLabel1 = New Belletra.Basis.Controls.BelletraLabel()
-        Me.BelletraLabel2 = New Belletra.Basis.Controls.BelletraLabel()
-        Me.txtOrt = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.BelletraLabel3 = New Belletra.Basis.Controls.BelletraLabel()
-        Me.txtVorwahl = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.btnOK = New Quatero.Controls.EvrovanButton()
+        Me.btnAbbrechen = New Quatero.Controls.EvrovanButton()
+        Me.grdPLZ = New Quatero.Controls.EvrovanDataGridView()
+        Me.btnSuchen = New Quatero.Controls.EvrovanButton()
+        Me.txtPLZ = New Quatero.Controls.EvrovanTextBox()
+        Me.BelletraLabel1 = New Quatero.Controls.EvrovanLabel()
+        Me.BelletraLabel2 = New Quatero.Controls.EvrovanLabel()
+        Me.txtOrt = New Quatero.Controls.EvrovanTextBox()
+        Me.BelletraLabel3 = New Quatero.Controls.EvrovanLabel()
+        Me.txtVorwahl = New Quatero.Controls.EvrovanTextBox()
         CType(Me.grdPLZ, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -57,9 +57,9 @@ Partial Class AdrPLZOrt
         Me.btnOK.Belletra_BorderRadius = 0
         Me.btnOK.Belletra_BorderSize = 1
         Me.btnOK.Belletra_UseCustomFlatDesign = False
-        Me.btnOK.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Fehler1
-        Me.btnOK.BelletraClickOnEnter = False
-        Me.btnOK.BelletraImageKey = Nothing
+        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Fehler1
+        Me.btnOK.EvrovanClickOnEnter = False
+        Me.btnOK.EvrovanImageKey = Nothing
         '
         'btnAbbrechen
         '
@@ -82,9 +82,9 @@ Partial Class AdrPLZOrt
         Me.btnAbbrechen.Belletra_BorderRadius = 0
         Me.btnAbbrechen.Belletra_BorderSize = 1
         Me.btnAbbrechen.Belletra_UseCustomFlatDesign = False
-        Me.btnAbbrechen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Fehler1
-        Me.btnAbbrechen.BelletraClickOnEnter = False
-        Me.btnAbbrechen.BelletraImageKey = Nothing
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Fehler1
+        Me.btnAbbrechen.EvrovanClickOnEnter = False
+        Me.btnAbbrechen.EvrovanImageKey = Nothing
         '
         'grdPLZ
         '
@@ -104,11 +104,11 @@ Partial Class AdrPLZOrt
         Me.grdPLZ.Size = New System.Drawing.Size(385, 243)
         Me.grdPLZ.TabIndex = 2
         Me.grdPLZ.TabStop = False
-        Me.grdPLZ.BelletraDGVColsNotInvisible = Nothing
-        Me.grdPLZ.BelletraDGVEditColumns = Nothing
-        Me.grdPLZ.BelletraDGVRegistryKey = ""
-        Me.grdPLZ.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.BelletraNichtKonfigurierbar
-        Me.grdPLZ.BelletraDGVStyle = True
+        Me.grdPLZ.EvrovanDGVColsNotInvisible = Nothing
+        Me.grdPLZ.EvrovanDGVEditColumns = Nothing
+        Me.grdPLZ.EvrovanDGVRegistryKey = ""
+        Me.grdPLZ.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.BelletraNichtKonfigurierbar
+        Me.grdPLZ.EvrovanDGVStyle = True
         '
         'btnSuchen
         '
@@ -132,9 +132,9 @@ Partial Class AdrPLZOrt
         Me.btnSuchen.Belletra_BorderRadius = 0
         Me.btnSuchen.Belletra_BorderSize = 1
         Me.btnSuchen.Belletra_UseCustomFlatDesign = False
-        Me.btnSuchen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Fehler1
-        Me.btnSuchen.BelletraClickOnEnter = False
-        Me.btnSuchen.BelletraImageKey = "Suchen"
+        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Fehler1
+        Me.btnSuchen.EvrovanClickOnEnter = False
+        Me.btnSuchen.EvrovanImageKey = "Suchen"
         '
         'txtPLZ
         '
@@ -144,16 +144,16 @@ Partial Class AdrPLZOrt
         Me.txtPLZ.Name = "txtPLZ"
         Me.txtPLZ.Size = New System.Drawing.Size(315, 20)
         Me.txtPLZ.TabIndex = 3
-        Me.txtPLZ.BelletraDataBoundProzentBox = False
-        Me.txtPLZ.BelletraFormatEnabled = False
-        Me.txtPLZ.BelletraFormatString = "#,##0.00"
-        Me.txtPLZ.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Euro
-        Me.txtPLZ.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtPLZ.BelletraOnFocusTextSelected = False
-        Me.txtPLZ.BelletraProzentAusgabeAktivieren = False
-        Me.txtPLZ.BelletraProzentText = "0,00000"
-        Me.txtPLZ.BelletraSetDefaultValue = True
-        Me.txtPLZ.BelletraWinContextMenuEnabled = True
+        Me.txtPLZ.EvrovanDataBoundProzentBox = False
+        Me.txtPLZ.EvrovanFormatEnabled = False
+        Me.txtPLZ.EvrovanFormatString = "#,##0.00"
+        Me.txtPLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtPLZ.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtPLZ.EvrovanOnFocusTextSelected = False
+        Me.txtPLZ.EvrovanProzentAusgabeAktivieren = False
+        Me.txtPLZ.EvrovanProzentText = "0,00000"
+        Me.txtPLZ.EvrovanSetDefaultValue = True
+        Me.txtPLZ.EvrovanWinContextMenuEnabled = True
         '
         'BelletraLabel1
         '
@@ -163,7 +163,7 @@ Partial Class AdrPLZOrt
         Me.BelletraLabel1.Size = New System.Drawing.Size(27, 13)
         Me.BelletraLabel1.TabIndex = 26
         Me.BelletraLabel1.Text = "PLZ"
-        Me.BelletraLabel1.BelletraWährungAnzeigen = False
+        Me.BelletraLabel1.EvrovanWährungAnzeigen = False
         '
         'BelletraLabel2
         '
@@ -173,7 +173,7 @@ Partial Class AdrPLZOrt
         Me.BelletraLabel2.Size = New System.Drawing.Size(21, 13)
         Me.BelletraLabel2.TabIndex = 28
         Me.BelletraLabel2.Text = "Ort"
-        Me.BelletraLabel2.BelletraWährungAnzeigen = False
+        Me.BelletraLabel2.EvrovanWährungAnzeigen = False
         '
         'txtOrt
         '
@@ -183,16 +183,16 @@ Partial Class AdrPLZOrt
         Me.txtOrt.Name = "txtOrt"
         Me.txtOrt.Size = New System.Drawing.Size(315, 20)
         Me.txtOrt.TabIndex = 0
-        Me.txtOrt.BelletraDataBoundProzentBox = False
-        Me.txtOrt.BelletraFormatEnabled = False
-        Me.txtOrt.BelletraFormatString = "#,##0.00"
-        Me.txtOrt.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Euro
-        Me.txtOrt.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtOrt.BelletraOnFocusTextSelected = False
-        Me.txtOrt.BelletraProzentAusgabeAktivieren = False
-        Me.txtOrt.BelletraProzentText = "0,00000"
-        Me.txtOrt.BelletraSetDefaultValue = True
-        Me.txtOrt.BelletraWinContextMenuEnabled = True
+        Me.txtOrt.EvrovanDataBoundProzentBox = False
+        Me.txtOrt.EvrovanFormatEnabled = False
+        Me.txtOrt.EvrovanFormatString = "#,##0.00"
+        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtOrt.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtOrt.EvrovanOnFocusTextSelected = False
+        Me.txtOrt.EvrovanProzentAusgabeAktivieren = False
+        Me.txtOrt.EvrovanProzentText = "0,00000"
+        Me.txtOrt.EvrovanSetDefaultValue = True
+        Me.txtOrt.EvrovanWinContextMenuEnabled = True
         '
         'BelletraLabel3
         '
@@ -202,7 +202,7 @@ Partial Class AdrPLZOrt
         Me.BelletraLabel3.Size = New System.Drawing.Size(45, 13)
         Me.BelletraLabel3.TabIndex = 30
         Me.BelletraLabel3.Text = "Vorwahl"
-        Me.BelletraLabel3.BelletraWährungAnzeigen = False
+        Me.BelletraLabel3.EvrovanWährungAnzeigen = False
         '
         'txtVorwahl
         '
@@ -212,16 +212,16 @@ Partial Class AdrPLZOrt
         Me.txtVorwahl.Name = "txtVorwahl"
         Me.txtVorwahl.Size = New System.Drawing.Size(315, 20)
         Me.txtVorwahl.TabIndex = 1
-        Me.txtVorwahl.BelletraDataBoundProzentBox = False
-        Me.txtVorwahl.BelletraFormatEnabled = False
-        Me.txtVorwahl.BelletraFormatString = "#,##0.00"
-        Me.txtVorwahl.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Euro
-        Me.txtVorwahl.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVorwahl.BelletraOnFocusTextSelected = False
-        Me.txtVorwahl.BelletraProzentAusgabeAktivieren = False
-        Me.txtVorwahl.BelletraProzentText = "0,00000"
-        Me.txtVorwahl.BelletraSetDefaultValue = True
-        Me.txtVorwahl.BelletraWinContextMenuEnabled = True
+        Me.txtVorwahl.EvrovanDataBoundProzentBox = False
+        Me.txtVorwahl.EvrovanFormatEnabled = False
+        Me.txtVorwahl.EvrovanFormatString = "#,##0.00"
+        Me.txtVorwahl.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtVorwahl.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVorwahl.EvrovanOnFocusTextSelected = False
+        Me.txtVorwahl.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVorwahl.EvrovanProzentText = "0,00000"
+        Me.txtVorwahl.EvrovanSetDefaultValue = True
+        Me.txtVorwahl.EvrovanWinContextMenuEnabled = True
         '
         'AdrPLZOrt
         '
@@ -241,22 +241,22 @@ Partial Class AdrPLZOrt
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "AdrPLZOrt"
         Me.Text = "Postleitzahl auswählen"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
-        Me.BelletraFormTabWithEnterEnabled = True
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
+        Me.EvrovanFormTabWithEnterEnabled = True
         CType(Me.grdPLZ, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents btnOK As Basis.Controls.BelletraButton
-    Friend WithEvents btnAbbrechen As Basis.Controls.BelletraButton
-    Friend WithEvents grdPLZ As Basis.Controls.BelletraDataGridView
-    Friend WithEvents btnSuchen As Basis.Controls.BelletraButton
-    Friend WithEvents txtPLZ As Basis.Controls.BelletraTextBox
-    Friend WithEvents BelletraLabel1 As Basis.Controls.BelletraLabel
-    Friend WithEvents BelletraLabel2 As Basis.Controls.BelletraLabel
-    Friend WithEvents txtOrt As Basis.Controls.BelletraTextBox
-    Friend WithEvents BelletraLabel3 As Basis.Controls.BelletraLabel
-    Friend WithEvents txtVorwahl As Basis.Controls.BelletraTextBox
+    Friend WithEvents btnOK As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnAbbrechen As Quatero.Controls.EvrovanButton
+    Friend WithEvents grdPLZ As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents btnSuchen As Quatero.Controls.EvrovanButton
+    Friend WithEvents txtPLZ As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents BelletraLabel1 As Quatero.Controls.EvrovanLabel
+    Friend WithEvents BelletraLabel2 As Quatero.Controls.EvrovanLabel
+    Friend WithEvents txtOrt As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents BelletraLabel3 As Quatero.Controls.EvrovanLabel
+    Friend WithEvents txtVorwahl As Quatero.Controls.EvrovanTextBox
 End Class

@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Datentypen.UtilString
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datentypen.UtilString
 Imports Belletra.Adressen.Allgemein.AdrConnect
 
 Public Class AdrPLZOrt

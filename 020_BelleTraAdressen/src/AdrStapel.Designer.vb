@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrStapel
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -29,9 +29,9 @@ Partial Class AdrStapel
         Dim NodeInteressen As System.Windows.Forms.TreeNode = New System.Windows.Forms.TreeNode("Interessen")
         Dim NodeFunktionenHeader As System.Windows.Forms.TreeNode = New System.Windows.Forms.TreeNode("Funktionen", New System.Windows.Forms.TreeNode() {NodeLoeschen, NodeMarkieren, NodeZuweisen, NodeInteressen})
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrStapel))
-        Me.SubFormHolder1 = New Belletra.Basis.Controls.SubFormHolder()
+        Me.SubFormHolder1 = New Quatero.Controls.SubFormHolder()
         Me.trvNavigation = New System.Windows.Forms.TreeView()
-        Me.SubFormHolder2 = New Belletra.Basis.Controls.SubFormHolder()
+        Me.SubFormHolder2 = New Quatero.Controls.SubFormHolder()
         Me.SuspendLayout()
         '
         'SubFormHolder1
@@ -102,14 +102,14 @@ Partial Class AdrStapel
         Me.MinimumSize = New System.Drawing.Size(875, 547)
         Me.Name = "AdrStapel"
         Me.Text = "Stapelverarbeitung"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
-        Me.BelletraFormWindowSaveOption = Belletra.Basis.FormsCore.UtilFormWindowSaveOption.NichtSpeichern
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.ResumeLayout(False)
 
     End Sub
 
-    Friend WithEvents SubFormHolder1 As Belletra.Basis.Controls.SubFormHolder
+    Friend WithEvents SubFormHolder1 As Quatero.Controls.SubFormHolder
     Friend WithEvents trvNavigation As System.Windows.Forms.TreeView
-    Friend WithEvents SubFormHolder2 As Belletra.Basis.Controls.SubFormHolder
+    Friend WithEvents SubFormHolder2 As Quatero.Controls.SubFormHolder
 End Class

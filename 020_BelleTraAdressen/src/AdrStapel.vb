@@ -1,13 +1,13 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.Registry
 
 ''' <summary>
 ''' Batch window: the tree picks a function, the upper holder shows the filter preview and the lower
 ''' holder shows the chosen function's form.
 ''' </summary>
 Public Class AdrStapel
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
     Private m_AdrStapelOption As AdrStapelOption
 
     Public Sub New(ByVal nGruppe As AdrGruppe)

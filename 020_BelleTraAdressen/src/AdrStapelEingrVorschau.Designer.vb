@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrStapelEingrVorschau
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -21,68 +21,68 @@ Partial Class AdrStapelEingrVorschau
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrStapelEingrVorschau))
-        Dim BelletraDataGridViewDefaultColumn1 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn2 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn3 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn4 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn5 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn6 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn7 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn8 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn9 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn10 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn11 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn12 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn13 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn14 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn15 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn16 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn17 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn18 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn19 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn20 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn21 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn22 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn23 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn24 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn25 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn26 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn27 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn28 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn29 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn30 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn31 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn32 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn33 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn34 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn35 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn36 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn37 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn38 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn39 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn40 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn41 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn42 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn43 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn44 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn45 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn46 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn1 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn2 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn3 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn4 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn5 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn6 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn7 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn8 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn9 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn10 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn11 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn12 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn13 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn14 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn15 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn16 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn17 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn18 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn19 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn20 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn21 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn22 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn23 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn24 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn25 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn26 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn27 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn28 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn29 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn30 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn31 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn32 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn33 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn34 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn35 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn36 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn37 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn38 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn39 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn40 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn41 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn42 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn43 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn44 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn45 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn46 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
         Me.tabCtl = New System.Windows.Forms.TabControl()
         Me.TabEingrenzung = New System.Windows.Forms.TabPage()
         Me.grpOptionen = New System.Windows.Forms.GroupBox()
-        Me.btnDeleteFilter = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnErweitert = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnDeleteFilter = New Quatero.Controls.EvrovanButton()
+        Me.btnErweitert = New Quatero.Controls.EvrovanButton()
         Me.grpDruck = New System.Windows.Forms.GroupBox()
-        Me.cmbSortierrichtung = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.cmbSortiertNach = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbSortierrichtung = New Quatero.Controls.EvrovanComboBox()
+        Me.cmbSortiertNach = New Quatero.Controls.EvrovanComboBox()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.FormHolderEingrenzung = New Belletra.Basis.Controls.SubFormHolder()
+        Me.FormHolderEingrenzung = New Quatero.Controls.SubFormHolder()
         Me.TabDetailAuswahl = New System.Windows.Forms.TabPage()
-        Me.grdAuswahlFooter = New Belletra.Controls.DataGridViewFooter()
-        Me.grdAuswahl = New Belletra.Basis.Controls.BelletraDataGridView()
-        Me.bNavAuswahl = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.grdAuswahlFooter = New Quatero.Controls.DataGridViewFooter()
+        Me.grdAuswahl = New Quatero.Controls.EvrovanDataGridView()
+        Me.bNavAuswahl = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.btnAktualisieren = New System.Windows.Forms.ToolStripButton()
@@ -157,9 +157,9 @@ Partial Class AdrStapelEingrVorschau
         Me.btnDeleteFilter.Belletra_BorderRadius = 0
         Me.btnDeleteFilter.Belletra_BorderSize = 1
         Me.btnDeleteFilter.Belletra_UseCustomFlatDesign = False
-        Me.btnDeleteFilter.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnDeleteFilter.BelletraClickOnEnter = False
-        Me.btnDeleteFilter.BelletraImageKey = "FilterLoeschen"
+        Me.btnDeleteFilter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnDeleteFilter.EvrovanClickOnEnter = False
+        Me.btnDeleteFilter.EvrovanImageKey = "FilterLoeschen"
         Me.btnDeleteFilter.Visible = False
         '
         'btnErweitert
@@ -182,9 +182,9 @@ Partial Class AdrStapelEingrVorschau
         Me.btnErweitert.Belletra_BorderRadius = 0
         Me.btnErweitert.Belletra_BorderSize = 1
         Me.btnErweitert.Belletra_UseCustomFlatDesign = False
-        Me.btnErweitert.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnErweitert.BelletraClickOnEnter = False
-        Me.btnErweitert.BelletraImageKey = Nothing
+        Me.btnErweitert.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnErweitert.EvrovanClickOnEnter = False
+        Me.btnErweitert.EvrovanImageKey = Nothing
         '
         'grpDruck
         '
@@ -306,7 +306,7 @@ Partial Class AdrStapelEingrVorschau
         Me.grdAuswahl.ShowCellToolTips = False
         Me.grdAuswahl.Size = New System.Drawing.Size(577, 366)
         Me.grdAuswahl.TabIndex = 0
-        Me.grdAuswahl.BelletraDGVColsNotInvisible = Nothing
+        Me.grdAuswahl.EvrovanDGVColsNotInvisible = Nothing
         BelletraDataGridViewDefaultColumn1.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn1.Name = "ID"
         BelletraDataGridViewDefaultColumn1.Visible = False
@@ -468,56 +468,56 @@ Partial Class AdrStapelEingrVorschau
         BelletraDataGridViewDefaultColumn46.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn46.Name = "AnzahlDebitoren"
         BelletraDataGridViewDefaultColumn46.Visible = False
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn7)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn8)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn9)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn10)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn11)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn12)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn13)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn14)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn15)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn16)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn17)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn18)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn19)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn20)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn21)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn22)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn23)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn24)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn25)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn26)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn27)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn28)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn29)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn30)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn31)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn32)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn33)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn34)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn35)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn36)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn37)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn38)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn39)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn40)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn41)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn42)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn43)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn44)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn45)
-        Me.grdAuswahl.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn46)
-        Me.grdAuswahl.BelletraDGVEditColumns = Nothing
-        Me.grdAuswahl.BelletraDGVRegistryKey = "AdrLibrasStapelverarbeitung_grdAuswahl"
-        Me.grdAuswahl.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.Inaktiv
-        Me.grdAuswahl.BelletraDGVStyle = True
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn7)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn8)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn9)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn10)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn11)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn12)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn13)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn14)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn15)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn16)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn17)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn18)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn19)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn20)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn21)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn22)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn23)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn24)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn25)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn26)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn27)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn28)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn29)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn30)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn31)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn32)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn33)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn34)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn35)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn36)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn37)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn38)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn39)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn40)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn41)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn42)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn43)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn44)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn45)
+        Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn46)
+        Me.grdAuswahl.EvrovanDGVEditColumns = Nothing
+        Me.grdAuswahl.EvrovanDGVRegistryKey = "AdrLibrasStapelverarbeitung_grdAuswahl"
+        Me.grdAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
+        Me.grdAuswahl.EvrovanDGVStyle = True
         '
         'bNavAuswahl
         '
@@ -572,9 +572,9 @@ Partial Class AdrStapelEingrVorschau
         Me.Controls.Add(Me.tabCtl)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "AdrStapelEingrVorschau"
-        Me.BelletraFormAutoBackColorEnabled = False
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormAutoBackColorEnabled = False
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.tabCtl.ResumeLayout(False)
         Me.TabEingrenzung.ResumeLayout(False)
         Me.grpOptionen.ResumeLayout(False)
@@ -593,22 +593,22 @@ Partial Class AdrStapelEingrVorschau
     Friend WithEvents tabCtl As System.Windows.Forms.TabControl
     Friend WithEvents TabEingrenzung As System.Windows.Forms.TabPage
     Friend WithEvents grpDruck As System.Windows.Forms.GroupBox
-    Friend WithEvents cmbSortierrichtung As Belletra.Basis.Controls.BelletraComboBox
-    Friend WithEvents cmbSortiertNach As Belletra.Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbSortierrichtung As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbSortiertNach As Quatero.Controls.EvrovanComboBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents FormHolderEingrenzung As Belletra.Basis.Controls.SubFormHolder
+    Friend WithEvents FormHolderEingrenzung As Quatero.Controls.SubFormHolder
     Friend WithEvents TabDetailAuswahl As System.Windows.Forms.TabPage
-    Friend WithEvents grdAuswahlFooter As Belletra.Controls.DataGridViewFooter
-    Friend WithEvents grdAuswahl As Belletra.Basis.Controls.BelletraDataGridView
-    Friend WithEvents bNavAuswahl As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents grdAuswahlFooter As Quatero.Controls.DataGridViewFooter
+    Friend WithEvents grdAuswahl As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bNavAuswahl As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents btnAktualisieren As System.Windows.Forms.ToolStripButton
     Friend WithEvents grpOptionen As System.Windows.Forms.GroupBox
-    Friend WithEvents btnDeleteFilter As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnErweitert As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnDeleteFilter As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnErweitert As Quatero.Controls.EvrovanButton
     Friend WithEvents bs As System.Windows.Forms.BindingSource
 
 End Class

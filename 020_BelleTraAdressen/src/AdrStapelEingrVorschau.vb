@@ -3,7 +3,7 @@ Public Class AdrStapelEingrVorschau
     Private m_AdrStapelOption As AdrStapelOption
     Private m_ErweitertFilter As BelleTra.Adressen.Allgemein.AdrEingrenzFilterErweitert = Nothing
     Private m_CurrentAnzeigeAdressForm As AdrMain
-    Private SqlRe As Belletra.Basis.Datenbank.SqlConnectResult
+    Private SqlRe As Quatero.Basis.Datenbank.SqlConnectResult
     Private blnEingabenGeändert As Boolean = False
 
     Public Sub New(nAdrStapelOption As AdrStapelOption)
@@ -29,14 +29,14 @@ Public Class AdrStapelEingrVorschau
         ' option.
         If Me.FormHolderEingrenzung.SubForm Is Nothing Then
             Dim nForm As New AdrStapelEingrenzung(m_AdrStapelOption.Gruppe)
-            nForm.BelletraFormAutoBackColorEnabled = False
+            nForm.EvrovanFormAutoBackColorEnabled = False
             nForm.SetBackColor(Me.TabEingrenzung.BackColor, Color.White)
             Me.FormHolderEingrenzung.SubForm = nForm
         End If
         LoadFeldCombo(Me.cmbSortiertNach)
         ' This value only matches if the query above returns a Feldname "Nummer".
         Me.cmbSortiertNach.SelectedValue = "Nummer"
-        Me.cmbSortierrichtung.DataSource = Belletra.Basis.Controls.ComboBoxWert.GetComboBoxDataTable("ASC;aufsteigend;DESC;absteigend")
+        Me.cmbSortierrichtung.DataSource = Quatero.Controls.ComboBoxWert.GetComboBoxDataTable("ASC;aufsteigend;DESC;absteigend")
         Me.cmbSortierrichtung.DisplayMember = "Display"
         Me.cmbSortierrichtung.ValueMember = "Value"
         Me.cmbSortierrichtung.SelectedValue = "ASC"
@@ -120,27 +120,27 @@ Public Class AdrStapelEingrVorschau
                         grdAuswahl.Columns("ID").Visible = False
                         grdAuswahl.Columns("Gruppe").Visible = False
                         ' ID and Gruppe stay hidden and cannot be shown through the column menu.
-                        grdAuswahl.BelletraDGVColsNotInvisible = {"ID", "Gruppe"}
+                        grdAuswahl.EvrovanDGVColsNotInvisible = {"ID", "Gruppe"}
 
                         grdAuswahl.Columns("AnzahlDebitoren").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
                         'Zahlen formatieren
-                        grdAuswahl.SetColumnFormat("MwStSatz", Belletra.Basis.Controls.BelletraDataGridViewColumnFormat.NummerFormat)
-                        grdAuswahl.SetColumnFormat("Regie Skontosatz", Belletra.Basis.Controls.BelletraDataGridViewColumnFormat.NummerFormat)
-                        grdAuswahl.SetColumnFormat("Projekt Skontosatz", Belletra.Basis.Controls.BelletraDataGridViewColumnFormat.NummerFormat)
-                        grdAuswahl.SetColumnFormat("Rabatt", Belletra.Basis.Controls.BelletraDataGridViewColumnFormat.NummerFormat)
-                        grdAuswahl.SetColumnFormat("Umsatz", Belletra.Basis.Controls.BelletraDataGridViewColumnFormat.NummerFormat)
-                        grdAuswahl.SetColumnFormat("AnlageDatum", Belletra.Basis.Controls.BelletraDataGridViewColumnFormat.DatumFormat)
-                        grdAuswahl.SetColumnFormat("UserDef11", Belletra.Basis.Controls.BelletraDataGridViewColumnFormat.DatumFormat)
-                        grdAuswahl.SetColumnFormat("UserDef12", Belletra.Basis.Controls.BelletraDataGridViewColumnFormat.DatumFormat)
-                        grdAuswahl.SetColumnFormat("Auswahl", Belletra.Basis.Controls.BelletraDataGridViewColumnFormat.BooleanFormat)
+                        grdAuswahl.SetColumnFormat("MwStSatz", Quatero.Controls.EvrovanDataGridViewColumnFormat.NummerFormat)
+                        grdAuswahl.SetColumnFormat("Regie Skontosatz", Quatero.Controls.EvrovanDataGridViewColumnFormat.NummerFormat)
+                        grdAuswahl.SetColumnFormat("Projekt Skontosatz", Quatero.Controls.EvrovanDataGridViewColumnFormat.NummerFormat)
+                        grdAuswahl.SetColumnFormat("Rabatt", Quatero.Controls.EvrovanDataGridViewColumnFormat.NummerFormat)
+                        grdAuswahl.SetColumnFormat("Umsatz", Quatero.Controls.EvrovanDataGridViewColumnFormat.NummerFormat)
+                        grdAuswahl.SetColumnFormat("AnlageDatum", Quatero.Controls.EvrovanDataGridViewColumnFormat.Datum)
+                        grdAuswahl.SetColumnFormat("UserDef11", Quatero.Controls.EvrovanDataGridViewColumnFormat.Datum)
+                        grdAuswahl.SetColumnFormat("UserDef12", Quatero.Controls.EvrovanDataGridViewColumnFormat.Datum)
+                        grdAuswahl.SetColumnFormat("Auswahl", Quatero.Controls.EvrovanDataGridViewColumnFormat.AuswahlFeld)
 
                         ' Auswahl is the only editable column, and its ticks are what
                         ' AuswahlSpeichern writes back.
                         grdAuswahl.SetColumnsReadOnly()
                         grdAuswahl.Columns("Auswahl").ReadOnly = False
 
-                        grdAuswahl.BelletraDGVEditColumns = {"Auswahl"}
+                        grdAuswahl.EvrovanDGVEditColumns = {"Auswahl"}
                         grdAuswahlFooter.SetFooterColumnBetragFormat("SumUmsatzNetto")
                         grdAuswahlFooter.Refresh()
                     End If
@@ -148,12 +148,12 @@ Public Class AdrStapelEingrVorschau
                     Me.tabCtl.Cursor = Cursors.Default
                 Catch ex As Exception
                     Me.tabCtl.Cursor = Cursors.Default
-                    Belletra.Basis.Forms.BelletraErrorBox.Show("AdrStapelEingrVorschau", "ShowData", ex.Message & vbNewLine & ex.StackTrace)
+                    Quatero.Basis.Forms.EvrovanErrorBox.Show("AdrStapelEingrVorschau", "ShowData", ex.Message & vbNewLine & ex.StackTrace)
                 End Try
             End If
         Catch ex As Exception
             Me.tabCtl.Cursor = Cursors.Default
-            Belletra.Basis.Forms.BelletraErrorBox.Show("AdrStapelEingrVorschau", "ShowData", ex.Message & vbNewLine & ex.StackTrace)
+            Quatero.Basis.Forms.EvrovanErrorBox.Show("AdrStapelEingrVorschau", "ShowData", ex.Message & vbNewLine & ex.StackTrace)
         End Try
 
     End Sub
@@ -173,7 +173,7 @@ Public Class AdrStapelEingrVorschau
         SqlRe.SaveChanges()
     End Sub
 
-    Private Sub grdAuswahl_BelletraColumnsMenuClosed(sender As Object, e As EventArgs) Handles grdAuswahl.BelletraColumnsMenuClosed
+    Private Sub grdAuswahl_BelletraColumnsMenuClosed(sender As Object, e As EventArgs) Handles grdAuswahl.EvrovanColumnsMenuClosed
         Me.Refresh()
         If Not m_AdrStapelOption.FormStapelParent Is Nothing Then
             m_AdrStapelOption.FormStapelParent.RefreshFormSpeziell()
@@ -198,7 +198,7 @@ Public Class AdrStapelEingrVorschau
     End Sub
 
     Private Sub ShowPopUp()
-        Dim popUp As New Belletra.Basis.Forms.PopUp(grdAuswahl)
+        Dim popUp As New Quatero.Basis.Forms.PopUp(grdAuswahl)
         popUp.AddItem("alle Markieren", "Haeckchen", AddressOf popUp_AlleAuswählen_Click)
         popUp.AddItem("alle Abwählen", AddressOf popUp_AlleAbwählen_Click)
         If grdAuswahl.SelectedRows.Count > 0 Then
@@ -215,7 +215,7 @@ Public Class AdrStapelEingrVorschau
 
     Private Sub SelektierteAdresseAnzeigen()
         If grdAuswahl.SelectedRows.Count > 0 Then
-            Dim nummer As Integer = Belletra.Basis.Datentypen.UtilInt.NZ(grdAuswahl.SelectedRows(0).Cells("Nummer").Value)
+            Dim nummer As Integer = Quatero.Basis.Datentypen.UtilInt.NZ(grdAuswahl.SelectedRows(0).Cells("Nummer").Value)
             ' A new window opens only when none exists or the last one was closed; otherwise the
             ' open one is reused.
             If m_CurrentAnzeigeAdressForm Is Nothing OrElse m_CurrentAnzeigeAdressForm.Visible = False Then
@@ -228,9 +228,9 @@ Public Class AdrStapelEingrVorschau
 
     Public Function GetDruckSortierung() As lorreZo.DruckSortierung
         Dim michDruck As New lorreZo.DruckSortierung
-        michDruck.SortFeldName = Belletra.Basis.Datentypen.UtilString.NZ(cmbSortiertNach.SelectedValue)
+        michDruck.SortFeldName = Quatero.Basis.Datentypen.UtilString.NZ(cmbSortiertNach.SelectedValue)
         ' Any value other than "ASC", including no selection, sorts descending.
-        If Belletra.Basis.Datentypen.UtilString.NZ(cmbSortierrichtung.SelectedValue) = "ASC" Then
+        If Quatero.Basis.Datentypen.UtilString.NZ(cmbSortierrichtung.SelectedValue) = "ASC" Then
             michDruck.SortRichtung = lorreZo.DruckSortierung.SortRichtungOption.Aufsteigend
         Else
             michDruck.SortRichtung = lorreZo.DruckSortierung.SortRichtungOption.Absteigend

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrStapelEingrenzung
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -21,7 +21,7 @@ Partial Class AdrStapelEingrenzung
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrStapelEingrenzung))
         Me.Label5 = New System.Windows.Forms.Label
-        Me.cmbGruppe = New Belletra.Basis.Controls.BelletraComboBox
+        Me.cmbGruppe = New Quatero.Controls.EvrovanComboBox
         Me.Label1 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
         Me.Label3 = New System.Windows.Forms.Label
@@ -30,26 +30,26 @@ Partial Class AdrStapelEingrenzung
         Me.Label7 = New System.Windows.Forms.Label
         Me.Label8 = New System.Windows.Forms.Label
         Me.Label9 = New System.Windows.Forms.Label
-        Me.txtStraßeVon = New Belletra.Basis.Controls.BelletraTextBox
-        Me.txtStraßeBis = New Belletra.Basis.Controls.BelletraTextBox
-        Me.txtPLZBis = New Belletra.Basis.Controls.BelletraTextBox
-        Me.txtPLZVon = New Belletra.Basis.Controls.BelletraTextBox
+        Me.txtStraßeVon = New Quatero.Controls.EvrovanTextBox
+        Me.txtStraßeBis = New Quatero.Controls.EvrovanTextBox
+        Me.txtPLZBis = New Quatero.Controls.EvrovanTextBox
+        Me.txtPLZVon = New Quatero.Controls.EvrovanTextBox
         Me.Label10 = New System.Windows.Forms.Label
         Me.Label11 = New System.Windows.Forms.Label
-        Me.txtOrt = New Belletra.Basis.Controls.BelletraTextBox
+        Me.txtOrt = New Quatero.Controls.EvrovanTextBox
         Me.Label12 = New System.Windows.Forms.Label
         Me.Label13 = New System.Windows.Forms.Label
-        Me.cmbSelektion = New Belletra.Basis.Controls.BelletraComboBox
-        Me.txtSelektion = New Belletra.Basis.Controls.BelletraTextBox
-        Me.txtBemerkung = New Belletra.Basis.Controls.BelletraTextBox
+        Me.cmbSelektion = New Quatero.Controls.EvrovanComboBox
+        Me.txtSelektion = New Quatero.Controls.EvrovanTextBox
+        Me.txtBemerkung = New Quatero.Controls.EvrovanTextBox
         Me.Label14 = New System.Windows.Forms.Label
         Me.chkMarkiert = New System.Windows.Forms.CheckBox
-        Me.cmbSuchnameVon = New Belletra.Basis.Controls.BelletraComboBoxJustInTime
-        Me.cmbName1Von = New Belletra.Basis.Controls.BelletraComboBoxJustInTime
-        Me.cmbNummerVon = New Belletra.Basis.Controls.BelletraComboBoxJustInTime
-        Me.cmbNummerBis = New Belletra.Basis.Controls.BelletraComboBoxJustInTime
-        Me.cmbName1Bis = New Belletra.Basis.Controls.BelletraComboBoxJustInTime
-        Me.cmbSuchnameBis = New Belletra.Basis.Controls.BelletraComboBoxJustInTime
+        Me.cmbSuchnameVon = New Quatero.Controls.EvrovanComboBoxJustInTime
+        Me.cmbName1Von = New Quatero.Controls.EvrovanComboBoxJustInTime
+        Me.cmbNummerVon = New Quatero.Controls.EvrovanComboBoxJustInTime
+        Me.cmbNummerBis = New Quatero.Controls.EvrovanComboBoxJustInTime
+        Me.cmbName1Bis = New Quatero.Controls.EvrovanComboBoxJustInTime
+        Me.cmbSuchnameBis = New Quatero.Controls.EvrovanComboBoxJustInTime
         Me.Label15 = New System.Windows.Forms.Label
         Me.SuspendLayout()
         '
@@ -151,16 +151,16 @@ Partial Class AdrStapelEingrenzung
         Me.txtStraßeVon.MaxLength = 40
         Me.txtStraßeVon.Name = "txtStraßeVon"
         Me.txtStraßeVon.Size = New System.Drawing.Size(133, 20)
-        Me.txtStraßeVon.BelletraDataBoundProzentBox = False
-        Me.txtStraßeVon.BelletraFormatEnabled = False
-        Me.txtStraßeVon.BelletraFormatString = "#,##0.00"
-        Me.txtStraßeVon.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.FormatUndAusgabeAuchProzentFeld
-        Me.txtStraßeVon.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtStraßeVon.BelletraOnFocusTextSelected = False
-        Me.txtStraßeVon.BelletraProzentAusgabeAktivieren = False
-        Me.txtStraßeVon.BelletraProzentText = "0,00000"
-        Me.txtStraßeVon.BelletraSetDefaultValue = True
-        Me.txtStraßeVon.BelletraWinContextMenuEnabled = True
+        Me.txtStraßeVon.EvrovanDataBoundProzentBox = False
+        Me.txtStraßeVon.EvrovanFormatEnabled = False
+        Me.txtStraßeVon.EvrovanFormatString = "#,##0.00"
+        Me.txtStraßeVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtStraßeVon.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtStraßeVon.EvrovanOnFocusTextSelected = False
+        Me.txtStraßeVon.EvrovanProzentAusgabeAktivieren = False
+        Me.txtStraßeVon.EvrovanProzentText = "0,00000"
+        Me.txtStraßeVon.EvrovanSetDefaultValue = True
+        Me.txtStraßeVon.EvrovanWinContextMenuEnabled = True
         Me.txtStraßeVon.TabIndex = 7
         '
         'txtStraßeBis
@@ -169,16 +169,16 @@ Partial Class AdrStapelEingrenzung
         Me.txtStraßeBis.MaxLength = 40
         Me.txtStraßeBis.Name = "txtStraßeBis"
         Me.txtStraßeBis.Size = New System.Drawing.Size(133, 20)
-        Me.txtStraßeBis.BelletraDataBoundProzentBox = False
-        Me.txtStraßeBis.BelletraFormatEnabled = False
-        Me.txtStraßeBis.BelletraFormatString = "#,##0.00"
-        Me.txtStraßeBis.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.FormatUndAusgabeAuchProzentFeld
-        Me.txtStraßeBis.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtStraßeBis.BelletraOnFocusTextSelected = False
-        Me.txtStraßeBis.BelletraProzentAusgabeAktivieren = False
-        Me.txtStraßeBis.BelletraProzentText = "0,00000"
-        Me.txtStraßeBis.BelletraSetDefaultValue = True
-        Me.txtStraßeBis.BelletraWinContextMenuEnabled = True
+        Me.txtStraßeBis.EvrovanDataBoundProzentBox = False
+        Me.txtStraßeBis.EvrovanFormatEnabled = False
+        Me.txtStraßeBis.EvrovanFormatString = "#,##0.00"
+        Me.txtStraßeBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtStraßeBis.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtStraßeBis.EvrovanOnFocusTextSelected = False
+        Me.txtStraßeBis.EvrovanProzentAusgabeAktivieren = False
+        Me.txtStraßeBis.EvrovanProzentText = "0,00000"
+        Me.txtStraßeBis.EvrovanSetDefaultValue = True
+        Me.txtStraßeBis.EvrovanWinContextMenuEnabled = True
         Me.txtStraßeBis.TabIndex = 8
         '
         'txtPLZBis
@@ -187,16 +187,16 @@ Partial Class AdrStapelEingrenzung
         Me.txtPLZBis.MaxLength = 6
         Me.txtPLZBis.Name = "txtPLZBis"
         Me.txtPLZBis.Size = New System.Drawing.Size(133, 20)
-        Me.txtPLZBis.BelletraDataBoundProzentBox = False
-        Me.txtPLZBis.BelletraFormatEnabled = False
-        Me.txtPLZBis.BelletraFormatString = "#,##0.00"
-        Me.txtPLZBis.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.FormatUndAusgabeAuchProzentFeld
-        Me.txtPLZBis.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtPLZBis.BelletraOnFocusTextSelected = False
-        Me.txtPLZBis.BelletraProzentAusgabeAktivieren = False
-        Me.txtPLZBis.BelletraProzentText = "0,00000"
-        Me.txtPLZBis.BelletraSetDefaultValue = True
-        Me.txtPLZBis.BelletraWinContextMenuEnabled = True
+        Me.txtPLZBis.EvrovanDataBoundProzentBox = False
+        Me.txtPLZBis.EvrovanFormatEnabled = False
+        Me.txtPLZBis.EvrovanFormatString = "#,##0.00"
+        Me.txtPLZBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtPLZBis.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtPLZBis.EvrovanOnFocusTextSelected = False
+        Me.txtPLZBis.EvrovanProzentAusgabeAktivieren = False
+        Me.txtPLZBis.EvrovanProzentText = "0,00000"
+        Me.txtPLZBis.EvrovanSetDefaultValue = True
+        Me.txtPLZBis.EvrovanWinContextMenuEnabled = True
         Me.txtPLZBis.TabIndex = 10
         '
         'txtPLZVon
@@ -205,16 +205,16 @@ Partial Class AdrStapelEingrenzung
         Me.txtPLZVon.MaxLength = 6
         Me.txtPLZVon.Name = "txtPLZVon"
         Me.txtPLZVon.Size = New System.Drawing.Size(133, 20)
-        Me.txtPLZVon.BelletraDataBoundProzentBox = False
-        Me.txtPLZVon.BelletraFormatEnabled = False
-        Me.txtPLZVon.BelletraFormatString = "#,##0.00"
-        Me.txtPLZVon.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.FormatUndAusgabeAuchProzentFeld
-        Me.txtPLZVon.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtPLZVon.BelletraOnFocusTextSelected = False
-        Me.txtPLZVon.BelletraProzentAusgabeAktivieren = False
-        Me.txtPLZVon.BelletraProzentText = "0,00000"
-        Me.txtPLZVon.BelletraSetDefaultValue = True
-        Me.txtPLZVon.BelletraWinContextMenuEnabled = True
+        Me.txtPLZVon.EvrovanDataBoundProzentBox = False
+        Me.txtPLZVon.EvrovanFormatEnabled = False
+        Me.txtPLZVon.EvrovanFormatString = "#,##0.00"
+        Me.txtPLZVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtPLZVon.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtPLZVon.EvrovanOnFocusTextSelected = False
+        Me.txtPLZVon.EvrovanProzentAusgabeAktivieren = False
+        Me.txtPLZVon.EvrovanProzentText = "0,00000"
+        Me.txtPLZVon.EvrovanSetDefaultValue = True
+        Me.txtPLZVon.EvrovanWinContextMenuEnabled = True
         Me.txtPLZVon.TabIndex = 9
         '
         'Label10
@@ -241,16 +241,16 @@ Partial Class AdrStapelEingrenzung
         Me.txtOrt.MaxLength = 40
         Me.txtOrt.Name = "txtOrt"
         Me.txtOrt.Size = New System.Drawing.Size(133, 20)
-        Me.txtOrt.BelletraDataBoundProzentBox = False
-        Me.txtOrt.BelletraFormatEnabled = False
-        Me.txtOrt.BelletraFormatString = "#,##0.00"
-        Me.txtOrt.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.FormatUndAusgabeAuchProzentFeld
-        Me.txtOrt.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtOrt.BelletraOnFocusTextSelected = False
-        Me.txtOrt.BelletraProzentAusgabeAktivieren = False
-        Me.txtOrt.BelletraProzentText = "0,00000"
-        Me.txtOrt.BelletraSetDefaultValue = True
-        Me.txtOrt.BelletraWinContextMenuEnabled = True
+        Me.txtOrt.EvrovanDataBoundProzentBox = False
+        Me.txtOrt.EvrovanFormatEnabled = False
+        Me.txtOrt.EvrovanFormatString = "#,##0.00"
+        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtOrt.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtOrt.EvrovanOnFocusTextSelected = False
+        Me.txtOrt.EvrovanProzentAusgabeAktivieren = False
+        Me.txtOrt.EvrovanProzentText = "0,00000"
+        Me.txtOrt.EvrovanSetDefaultValue = True
+        Me.txtOrt.EvrovanWinContextMenuEnabled = True
         Me.txtOrt.TabIndex = 11
         '
         'Label12
@@ -288,16 +288,16 @@ Partial Class AdrStapelEingrenzung
         Me.txtSelektion.Location = New System.Drawing.Point(235, 253)
         Me.txtSelektion.Name = "txtSelektion"
         Me.txtSelektion.Size = New System.Drawing.Size(133, 20)
-        Me.txtSelektion.BelletraDataBoundProzentBox = False
-        Me.txtSelektion.BelletraFormatEnabled = False
-        Me.txtSelektion.BelletraFormatString = "#,##0.00"
-        Me.txtSelektion.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.FormatUndAusgabeAuchProzentFeld
-        Me.txtSelektion.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtSelektion.BelletraOnFocusTextSelected = False
-        Me.txtSelektion.BelletraProzentAusgabeAktivieren = False
-        Me.txtSelektion.BelletraProzentText = "0,00000"
-        Me.txtSelektion.BelletraSetDefaultValue = True
-        Me.txtSelektion.BelletraWinContextMenuEnabled = True
+        Me.txtSelektion.EvrovanDataBoundProzentBox = False
+        Me.txtSelektion.EvrovanFormatEnabled = False
+        Me.txtSelektion.EvrovanFormatString = "#,##0.00"
+        Me.txtSelektion.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtSelektion.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtSelektion.EvrovanOnFocusTextSelected = False
+        Me.txtSelektion.EvrovanProzentAusgabeAktivieren = False
+        Me.txtSelektion.EvrovanProzentText = "0,00000"
+        Me.txtSelektion.EvrovanSetDefaultValue = True
+        Me.txtSelektion.EvrovanWinContextMenuEnabled = True
         Me.txtSelektion.TabIndex = 13
         '
         'txtBemerkung
@@ -305,16 +305,16 @@ Partial Class AdrStapelEingrenzung
         Me.txtBemerkung.Location = New System.Drawing.Point(80, 198)
         Me.txtBemerkung.Name = "txtBemerkung"
         Me.txtBemerkung.Size = New System.Drawing.Size(133, 20)
-        Me.txtBemerkung.BelletraDataBoundProzentBox = False
-        Me.txtBemerkung.BelletraFormatEnabled = False
-        Me.txtBemerkung.BelletraFormatString = "#,##0.00"
-        Me.txtBemerkung.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.FormatUndAusgabeAuchProzentFeld
-        Me.txtBemerkung.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtBemerkung.BelletraOnFocusTextSelected = False
-        Me.txtBemerkung.BelletraProzentAusgabeAktivieren = False
-        Me.txtBemerkung.BelletraProzentText = "0,00000"
-        Me.txtBemerkung.BelletraSetDefaultValue = True
-        Me.txtBemerkung.BelletraWinContextMenuEnabled = True
+        Me.txtBemerkung.EvrovanDataBoundProzentBox = False
+        Me.txtBemerkung.EvrovanFormatEnabled = False
+        Me.txtBemerkung.EvrovanFormatString = "#,##0.00"
+        Me.txtBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtBemerkung.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtBemerkung.EvrovanOnFocusTextSelected = False
+        Me.txtBemerkung.EvrovanProzentAusgabeAktivieren = False
+        Me.txtBemerkung.EvrovanProzentText = "0,00000"
+        Me.txtBemerkung.EvrovanSetDefaultValue = True
+        Me.txtBemerkung.EvrovanWinContextMenuEnabled = True
         Me.txtBemerkung.TabIndex = 14
         '
         'Label14
@@ -349,11 +349,11 @@ Partial Class AdrStapelEingrenzung
         Me.cmbSuchnameVon.Location = New System.Drawing.Point(80, 39)
         Me.cmbSuchnameVon.Name = "cmbSuchnameVon"
         Me.cmbSuchnameVon.Size = New System.Drawing.Size(133, 21)
-        Me.cmbSuchnameVon.BelletraJITAutoCompleteReloadOption = Nothing
-        Me.cmbSuchnameVon.BelletraJITDataTable = Nothing
-        Me.cmbSuchnameVon.BelletraJITOneClickClose = False
-        Me.cmbSuchnameVon.BelletraJITSelectedText = ""
-        Me.cmbSuchnameVon.BelletraJITSelectedValue = Nothing
+        Me.cmbSuchnameVon.EvrovanJITAutoCompleteReloadOption = Nothing
+        Me.cmbSuchnameVon.EvrovanJITDataTable = Nothing
+        Me.cmbSuchnameVon.EvrovanJITOneClickClose = False
+        Me.cmbSuchnameVon.EvrovanJITSelectedText = ""
+        Me.cmbSuchnameVon.EvrovanJITSelectedValue = Nothing
         Me.cmbSuchnameVon.TabIndex = 1
         '
         'cmbName1Von
@@ -367,11 +367,11 @@ Partial Class AdrStapelEingrenzung
         Me.cmbName1Von.Location = New System.Drawing.Point(80, 66)
         Me.cmbName1Von.Name = "cmbName1Von"
         Me.cmbName1Von.Size = New System.Drawing.Size(133, 21)
-        Me.cmbName1Von.BelletraJITAutoCompleteReloadOption = Nothing
-        Me.cmbName1Von.BelletraJITDataTable = Nothing
-        Me.cmbName1Von.BelletraJITOneClickClose = False
-        Me.cmbName1Von.BelletraJITSelectedText = ""
-        Me.cmbName1Von.BelletraJITSelectedValue = Nothing
+        Me.cmbName1Von.EvrovanJITAutoCompleteReloadOption = Nothing
+        Me.cmbName1Von.EvrovanJITDataTable = Nothing
+        Me.cmbName1Von.EvrovanJITOneClickClose = False
+        Me.cmbName1Von.EvrovanJITSelectedText = ""
+        Me.cmbName1Von.EvrovanJITSelectedValue = Nothing
         Me.cmbName1Von.TabIndex = 3
         '
         'cmbNummerVon
@@ -385,11 +385,11 @@ Partial Class AdrStapelEingrenzung
         Me.cmbNummerVon.Location = New System.Drawing.Point(80, 93)
         Me.cmbNummerVon.Name = "cmbNummerVon"
         Me.cmbNummerVon.Size = New System.Drawing.Size(133, 21)
-        Me.cmbNummerVon.BelletraJITAutoCompleteReloadOption = Nothing
-        Me.cmbNummerVon.BelletraJITDataTable = Nothing
-        Me.cmbNummerVon.BelletraJITOneClickClose = False
-        Me.cmbNummerVon.BelletraJITSelectedText = ""
-        Me.cmbNummerVon.BelletraJITSelectedValue = Nothing
+        Me.cmbNummerVon.EvrovanJITAutoCompleteReloadOption = Nothing
+        Me.cmbNummerVon.EvrovanJITDataTable = Nothing
+        Me.cmbNummerVon.EvrovanJITOneClickClose = False
+        Me.cmbNummerVon.EvrovanJITSelectedText = ""
+        Me.cmbNummerVon.EvrovanJITSelectedValue = Nothing
         Me.cmbNummerVon.TabIndex = 5
         '
         'cmbNummerBis
@@ -403,11 +403,11 @@ Partial Class AdrStapelEingrenzung
         Me.cmbNummerBis.Location = New System.Drawing.Point(235, 93)
         Me.cmbNummerBis.Name = "cmbNummerBis"
         Me.cmbNummerBis.Size = New System.Drawing.Size(133, 21)
-        Me.cmbNummerBis.BelletraJITAutoCompleteReloadOption = Nothing
-        Me.cmbNummerBis.BelletraJITDataTable = Nothing
-        Me.cmbNummerBis.BelletraJITOneClickClose = False
-        Me.cmbNummerBis.BelletraJITSelectedText = ""
-        Me.cmbNummerBis.BelletraJITSelectedValue = Nothing
+        Me.cmbNummerBis.EvrovanJITAutoCompleteReloadOption = Nothing
+        Me.cmbNummerBis.EvrovanJITDataTable = Nothing
+        Me.cmbNummerBis.EvrovanJITOneClickClose = False
+        Me.cmbNummerBis.EvrovanJITSelectedText = ""
+        Me.cmbNummerBis.EvrovanJITSelectedValue = Nothing
         Me.cmbNummerBis.TabIndex = 6
         '
         'cmbName1Bis
@@ -421,11 +421,11 @@ Partial Class AdrStapelEingrenzung
         Me.cmbName1Bis.Location = New System.Drawing.Point(235, 66)
         Me.cmbName1Bis.Name = "cmbName1Bis"
         Me.cmbName1Bis.Size = New System.Drawing.Size(133, 21)
-        Me.cmbName1Bis.BelletraJITAutoCompleteReloadOption = Nothing
-        Me.cmbName1Bis.BelletraJITDataTable = Nothing
-        Me.cmbName1Bis.BelletraJITOneClickClose = False
-        Me.cmbName1Bis.BelletraJITSelectedText = ""
-        Me.cmbName1Bis.BelletraJITSelectedValue = Nothing
+        Me.cmbName1Bis.EvrovanJITAutoCompleteReloadOption = Nothing
+        Me.cmbName1Bis.EvrovanJITDataTable = Nothing
+        Me.cmbName1Bis.EvrovanJITOneClickClose = False
+        Me.cmbName1Bis.EvrovanJITSelectedText = ""
+        Me.cmbName1Bis.EvrovanJITSelectedValue = Nothing
         Me.cmbName1Bis.TabIndex = 4
         '
         'cmbSuchnameBis
@@ -439,11 +439,11 @@ Partial Class AdrStapelEingrenzung
         Me.cmbSuchnameBis.Location = New System.Drawing.Point(235, 39)
         Me.cmbSuchnameBis.Name = "cmbSuchnameBis"
         Me.cmbSuchnameBis.Size = New System.Drawing.Size(133, 21)
-        Me.cmbSuchnameBis.BelletraJITAutoCompleteReloadOption = Nothing
-        Me.cmbSuchnameBis.BelletraJITDataTable = Nothing
-        Me.cmbSuchnameBis.BelletraJITOneClickClose = False
-        Me.cmbSuchnameBis.BelletraJITSelectedText = ""
-        Me.cmbSuchnameBis.BelletraJITSelectedValue = Nothing
+        Me.cmbSuchnameBis.EvrovanJITAutoCompleteReloadOption = Nothing
+        Me.cmbSuchnameBis.EvrovanJITDataTable = Nothing
+        Me.cmbSuchnameBis.EvrovanJITOneClickClose = False
+        Me.cmbSuchnameBis.EvrovanJITSelectedText = ""
+        Me.cmbSuchnameBis.EvrovanJITSelectedValue = Nothing
         Me.cmbSuchnameBis.TabIndex = 2
         '
         'Label15
@@ -493,15 +493,15 @@ Partial Class AdrStapelEingrenzung
         Me.Controls.Add(Me.cmbGruppe)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "AdrStapelEingrenzung"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
-        Me.BelletraFormTabWithEnterEnabled = True
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
+        Me.EvrovanFormTabWithEnterEnabled = True
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
     Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents cmbGruppe As Belletra.Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbGruppe As Quatero.Controls.EvrovanComboBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
@@ -510,25 +510,25 @@ Partial Class AdrStapelEingrenzung
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Label9 As System.Windows.Forms.Label
-    Friend WithEvents txtStraßeVon As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtStraßeBis As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtPLZBis As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtPLZVon As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtStraßeVon As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtStraßeBis As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtPLZBis As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtPLZVon As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Label11 As System.Windows.Forms.Label
-    Friend WithEvents txtOrt As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtOrt As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents Label13 As System.Windows.Forms.Label
-    Friend WithEvents cmbSelektion As Belletra.Basis.Controls.BelletraComboBox
-    Friend WithEvents txtSelektion As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtBemerkung As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents cmbSelektion As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents txtSelektion As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtBemerkung As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents chkMarkiert As System.Windows.Forms.CheckBox
-    Friend WithEvents cmbSuchnameVon As Belletra.Basis.Controls.BelletraComboBoxJustInTime
-    Friend WithEvents cmbName1Von As Belletra.Basis.Controls.BelletraComboBoxJustInTime
-    Friend WithEvents cmbNummerVon As Belletra.Basis.Controls.BelletraComboBoxJustInTime
-    Friend WithEvents cmbNummerBis As Belletra.Basis.Controls.BelletraComboBoxJustInTime
-    Friend WithEvents cmbName1Bis As Belletra.Basis.Controls.BelletraComboBoxJustInTime
-    Friend WithEvents cmbSuchnameBis As Belletra.Basis.Controls.BelletraComboBoxJustInTime
+    Friend WithEvents cmbSuchnameVon As Quatero.Controls.EvrovanComboBoxJustInTime
+    Friend WithEvents cmbName1Von As Quatero.Controls.EvrovanComboBoxJustInTime
+    Friend WithEvents cmbNummerVon As Quatero.Controls.EvrovanComboBoxJustInTime
+    Friend WithEvents cmbNummerBis As Quatero.Controls.EvrovanComboBoxJustInTime
+    Friend WithEvents cmbName1Bis As Quatero.Controls.EvrovanComboBoxJustInTime
+    Friend WithEvents cmbSuchnameBis As Quatero.Controls.EvrovanComboBoxJustInTime
     Friend WithEvents Label15 As System.Windows.Forms.Label
 End Class

@@ -1,7 +1,7 @@
 Imports BelleTra.Adressen.Allgemein
-Imports BelleTra.Basis.Controls
-Imports BelleTra.Basis.Datentypen
-Imports BelleTra.Basis.Datenbank
+Imports Quatero.Controls
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datenbank
 
 ''' <summary>
 ''' Dialog that collects range and text limits for one address group and returns them through
@@ -103,15 +103,15 @@ Public Class AdrStapelEingrenzung
         cmbSuchnameBis.LoadAutoCompleteCustomSource(m_SuchNameDataTable, "SuchName")
     End Sub
 
-    Private Sub cmbSuchname_BelletraDataGridViewJustInTimeComboCtl_Load(ByVal JITDataGridView As BelletraDataGridViewJustInTimeComboCtl) _
-    Handles cmbSuchnameVon.BelletraDataGridViewJustInTimeComboCtl_Load, cmbSuchnameBis.BelletraDataGridViewJustInTimeComboCtl_Load
+    Private Sub cmbSuchname_BelletraDataGridViewJustInTimeComboCtl_Load(ByVal JITDataGridView As EvrovanDataGridViewJustInTimeComboCtl) _
+    Handles cmbSuchnameVon.EvrovanDataGridViewJustInTimeComboCtl_Load, cmbSuchnameBis.EvrovanDataGridViewJustInTimeComboCtl_Load
 
         ' The grid load can be raised before the table exists. In that case nothing is bound.
         If m_SuchNameDataTable Is Nothing Then
             Exit Sub
         End If
 
-        JITDataGridView.DataSourceJITDataTable = New BelletraDataGridViewJustInTime.DataSourceJustInTimeDataTable(m_SuchNameDataTable)
+        JITDataGridView.DataSourceJITDataTable = New EvrovanDataGridViewJustInTime.DataSourceJustInTimeDataTable(m_SuchNameDataTable)
         JITDataGridView.Columns("SuchName").Width = cmbSuchnameVon.Width
         JITDataGridView.Columns("SuchName").HeaderText = "Suchname"
         JITDataGridView.Columns("Nummer").Width = 65
@@ -148,14 +148,14 @@ Public Class AdrStapelEingrenzung
         cmbName1Bis.LoadAutoCompleteCustomSource(m_Name1DataTable, "Name1")
     End Sub
 
-    Private Sub cmbName1_BelletraDataGridViewJustInTimeComboCtl_Load(ByVal JITDataGridView As BelletraDataGridViewJustInTimeComboCtl) _
-    Handles cmbName1Von.BelletraDataGridViewJustInTimeComboCtl_Load, cmbName1Bis.BelletraDataGridViewJustInTimeComboCtl_Load
+    Private Sub cmbName1_BelletraDataGridViewJustInTimeComboCtl_Load(ByVal JITDataGridView As EvrovanDataGridViewJustInTimeComboCtl) _
+    Handles cmbName1Von.EvrovanDataGridViewJustInTimeComboCtl_Load, cmbName1Bis.EvrovanDataGridViewJustInTimeComboCtl_Load
 
         If m_Name1DataTable Is Nothing Then
             Exit Sub
         End If
 
-        JITDataGridView.DataSourceJITDataTable = New BelletraDataGridViewJustInTime.DataSourceJustInTimeDataTable(m_Name1DataTable)
+        JITDataGridView.DataSourceJITDataTable = New EvrovanDataGridViewJustInTime.DataSourceJustInTimeDataTable(m_Name1DataTable)
         JITDataGridView.Columns("Name1").Width = cmbName1Von.Width
         JITDataGridView.Columns("Name1").HeaderText = "Name1"
         JITDataGridView.Columns("Nummer").Width = 65
@@ -194,14 +194,14 @@ Public Class AdrStapelEingrenzung
 
     End Sub
 
-    Private Sub cmbNummer_BelletraDataGridViewJustInTimeComboCtl_Load(ByVal JITDataGridView As BelletraDataGridViewJustInTimeComboCtl) _
-    Handles cmbNummerVon.BelletraDataGridViewJustInTimeComboCtl_Load, cmbNummerBis.BelletraDataGridViewJustInTimeComboCtl_Load
+    Private Sub cmbNummer_BelletraDataGridViewJustInTimeComboCtl_Load(ByVal JITDataGridView As EvrovanDataGridViewJustInTimeComboCtl) _
+    Handles cmbNummerVon.EvrovanDataGridViewJustInTimeComboCtl_Load, cmbNummerBis.EvrovanDataGridViewJustInTimeComboCtl_Load
 
         If m_NummerDataTable Is Nothing Then
             Exit Sub
         End If
 
-        JITDataGridView.DataSourceJITDataTable = New BelletraDataGridViewJustInTime.DataSourceJustInTimeDataTable(m_NummerDataTable)
+        JITDataGridView.DataSourceJITDataTable = New EvrovanDataGridViewJustInTime.DataSourceJustInTimeDataTable(m_NummerDataTable)
         JITDataGridView.Columns("Nummer").Width = cmbNummerVon.Width
         JITDataGridView.Columns("Suchname").Width = 90
         JITDataGridView.Columns("Ort").Width = 90
@@ -237,12 +237,12 @@ Public Class AdrStapelEingrenzung
     End Sub
 
     Private Sub reloadcombos()
-        cmbSuchnameVon.Raise_BelletraDataGridViewJustInTimeComboCtl_Load()
-        cmbSuchnameBis.Raise_BelletraDataGridViewJustInTimeComboCtl_Load()
-        cmbName1Von.Raise_BelletraDataGridViewJustInTimeComboCtl_Load()
-        cmbName1Bis.Raise_BelletraDataGridViewJustInTimeComboCtl_Load()
-        cmbNummerVon.Raise_BelletraDataGridViewJustInTimeComboCtl_Load()
-        cmbNummerBis.Raise_BelletraDataGridViewJustInTimeComboCtl_Load()
+        cmbSuchnameVon.Raise_EvrovanDataGridViewJustInTimeComboCtl_Load()
+        cmbSuchnameBis.Raise_EvrovanDataGridViewJustInTimeComboCtl_Load()
+        cmbName1Von.Raise_EvrovanDataGridViewJustInTimeComboCtl_Load()
+        cmbName1Bis.Raise_EvrovanDataGridViewJustInTimeComboCtl_Load()
+        cmbNummerVon.Raise_EvrovanDataGridViewJustInTimeComboCtl_Load()
+        cmbNummerBis.Raise_EvrovanDataGridViewJustInTimeComboCtl_Load()
     End Sub
 
 #End Region

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrStapelMarkieren
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -21,9 +21,9 @@ Partial Class AdrStapelMarkieren
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrStapelMarkieren))
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.btnAlleDemarkieren = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnStapelDemarkieren = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnStapelMarkieren = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnAlleDemarkieren = New Quatero.Controls.EvrovanButton()
+        Me.btnStapelDemarkieren = New Quatero.Controls.EvrovanButton()
+        Me.btnStapelMarkieren = New Quatero.Controls.EvrovanButton()
         Me.lblAnzahlMarkiert = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.GroupBox1.SuspendLayout()
@@ -68,9 +68,9 @@ Partial Class AdrStapelMarkieren
         Me.btnAlleDemarkieren.Belletra_BorderRadius = 0
         Me.btnAlleDemarkieren.Belletra_BorderSize = 1
         Me.btnAlleDemarkieren.Belletra_UseCustomFlatDesign = False
-        Me.btnAlleDemarkieren.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnAlleDemarkieren.BelletraClickOnEnter = False
-        Me.btnAlleDemarkieren.BelletraImageKey = Nothing
+        Me.btnAlleDemarkieren.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnAlleDemarkieren.EvrovanClickOnEnter = False
+        Me.btnAlleDemarkieren.EvrovanImageKey = Nothing
         '
         'btnStapelDemarkieren
         '
@@ -94,9 +94,9 @@ Partial Class AdrStapelMarkieren
         Me.btnStapelDemarkieren.Belletra_BorderRadius = 0
         Me.btnStapelDemarkieren.Belletra_BorderSize = 1
         Me.btnStapelDemarkieren.Belletra_UseCustomFlatDesign = False
-        Me.btnStapelDemarkieren.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnStapelDemarkieren.BelletraClickOnEnter = False
-        Me.btnStapelDemarkieren.BelletraImageKey = Nothing
+        Me.btnStapelDemarkieren.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnStapelDemarkieren.EvrovanClickOnEnter = False
+        Me.btnStapelDemarkieren.EvrovanImageKey = Nothing
         '
         'btnStapelMarkieren
         '
@@ -121,9 +121,9 @@ Partial Class AdrStapelMarkieren
         Me.btnStapelMarkieren.Belletra_BorderRadius = 0
         Me.btnStapelMarkieren.Belletra_BorderSize = 1
         Me.btnStapelMarkieren.Belletra_UseCustomFlatDesign = False
-        Me.btnStapelMarkieren.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnStapelMarkieren.BelletraClickOnEnter = False
-        Me.btnStapelMarkieren.BelletraImageKey = "Klemmbrett"
+        Me.btnStapelMarkieren.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnStapelMarkieren.EvrovanClickOnEnter = False
+        Me.btnStapelMarkieren.EvrovanImageKey = "Klemmbrett"
         '
         'lblAnzahlMarkiert
         '
@@ -152,9 +152,9 @@ Partial Class AdrStapelMarkieren
         Me.Controls.Add(Me.GroupBox1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "AdrStapelMarkieren"
-        Me.BelletraFormAutoBackColorEnabled = False
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormAutoBackColorEnabled = False
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.ResumeLayout(False)
@@ -163,7 +163,7 @@ Partial Class AdrStapelMarkieren
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents lblAnzahlMarkiert As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents btnAlleDemarkieren As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnStapelDemarkieren As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnStapelMarkieren As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnAlleDemarkieren As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnStapelDemarkieren As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnStapelMarkieren As Quatero.Controls.EvrovanButton
 End Class

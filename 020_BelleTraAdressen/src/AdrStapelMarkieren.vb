@@ -1,7 +1,7 @@
 Imports BelleTra.Adressen.Allgemein.AdrConnect
 
 Public Class AdrStapelMarkieren
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
     Implements IAdrStapelForm
 
 

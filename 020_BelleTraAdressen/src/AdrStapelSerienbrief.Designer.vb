@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrStapelSerienbrief
-   Inherits Belletra.Basis.Forms.BelletraForm
+   Inherits Quatero.Basis.Forms.EvrovanForm
 
    'Form overrides dispose to clean up the component list.
    <System.Diagnostics.DebuggerNonUserCode()> _
@@ -21,9 +21,9 @@ Partial Class AdrStapelSerienbrief
    Private Sub InitializeComponent()
       Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrStapelSerienbrief))
       Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-      Me.btnVorgabewerte_Vorlagen = New Belletra.Basis.Controls.BelletraButton()
-      Me.btnDrucken = New Belletra.Basis.Controls.BelletraButton()
-      Me.cmbSerienbriefVorlage = New Belletra.Basis.Controls.BelletraComboBoxJustInTime()
+      Me.btnVorgabewerte_Vorlagen = New Quatero.Controls.EvrovanButton()
+      Me.btnDrucken = New Quatero.Controls.EvrovanButton()
+      Me.cmbSerienbriefVorlage = New Quatero.Controls.EvrovanComboBoxJustInTime()
       Me.Label1 = New System.Windows.Forms.Label()
       Me.GroupBox1.SuspendLayout()
       Me.SuspendLayout()
@@ -63,9 +63,9 @@ Partial Class AdrStapelSerienbrief
       Me.btnVorgabewerte_Vorlagen.Belletra_BorderRadius = 0
       Me.btnVorgabewerte_Vorlagen.Belletra_BorderSize = 1
       Me.btnVorgabewerte_Vorlagen.Belletra_UseCustomFlatDesign = False
-      Me.btnVorgabewerte_Vorlagen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Classic
-      Me.btnVorgabewerte_Vorlagen.BelletraClickOnEnter = False
-      Me.btnVorgabewerte_Vorlagen.BelletraImageKey = ""
+      Me.btnVorgabewerte_Vorlagen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Classic
+      Me.btnVorgabewerte_Vorlagen.EvrovanClickOnEnter = False
+      Me.btnVorgabewerte_Vorlagen.EvrovanImageKey = ""
       '
       'btnDrucken
       '
@@ -91,9 +91,9 @@ Partial Class AdrStapelSerienbrief
       Me.btnDrucken.Belletra_BorderRadius = 0
       Me.btnDrucken.Belletra_BorderSize = 1
       Me.btnDrucken.Belletra_UseCustomFlatDesign = False
-      Me.btnDrucken.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Full
-      Me.btnDrucken.BelletraClickOnEnter = False
-      Me.btnDrucken.BelletraImageKey = "Word"
+      Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Full
+      Me.btnDrucken.EvrovanClickOnEnter = False
+      Me.btnDrucken.EvrovanImageKey = "Word"
       '
       'cmbSerienbriefVorlage
       '
@@ -106,11 +106,11 @@ Partial Class AdrStapelSerienbrief
       Me.cmbSerienbriefVorlage.Name = "cmbSerienbriefVorlage"
       Me.cmbSerienbriefVorlage.Size = New System.Drawing.Size(180, 21)
       Me.cmbSerienbriefVorlage.TabIndex = 14
-      Me.cmbSerienbriefVorlage.BelletraJITAutoCompleteReloadOption = Nothing
-      Me.cmbSerienbriefVorlage.BelletraJITDataTable = Nothing
-      Me.cmbSerienbriefVorlage.BelletraJITOneClickClose = False
-      Me.cmbSerienbriefVorlage.BelletraJITSelectedText = ""
-      Me.cmbSerienbriefVorlage.BelletraJITSelectedValue = Nothing
+      Me.cmbSerienbriefVorlage.EvrovanJITAutoCompleteReloadOption = Nothing
+      Me.cmbSerienbriefVorlage.EvrovanJITDataTable = Nothing
+      Me.cmbSerienbriefVorlage.EvrovanJITOneClickClose = False
+      Me.cmbSerienbriefVorlage.EvrovanJITSelectedText = ""
+      Me.cmbSerienbriefVorlage.EvrovanJITSelectedValue = Nothing
       '
       'Label1
       '
@@ -129,9 +129,9 @@ Partial Class AdrStapelSerienbrief
       Me.Controls.Add(Me.GroupBox1)
       Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
       Me.Name = "AdrStapelSerienbrief"
-      Me.BelletraFormAutoBackColorEnabled = False
-      Me.BelletraFormBackupLeft = 15
-      Me.BelletraFormBackupTop = 15
+      Me.EvrovanFormAutoBackColorEnabled = False
+      Me.EvrovanFormBackupLeft = 15
+      Me.EvrovanFormBackupTop = 15
       Me.GroupBox1.ResumeLayout(False)
       Me.GroupBox1.PerformLayout()
       Me.ResumeLayout(False)
@@ -139,7 +139,7 @@ Partial Class AdrStapelSerienbrief
    End Sub
    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
    Friend WithEvents Label1 As System.Windows.Forms.Label
-   Friend WithEvents btnDrucken As Belletra.Basis.Controls.BelletraButton
-   Friend WithEvents cmbSerienbriefVorlage As Belletra.Basis.Controls.BelletraComboBoxJustInTime
-   Friend WithEvents btnVorgabewerte_Vorlagen As Belletra.Basis.Controls.BelletraButton
+   Friend WithEvents btnDrucken As Quatero.Controls.EvrovanButton
+   Friend WithEvents cmbSerienbriefVorlage As Quatero.Controls.EvrovanComboBoxJustInTime
+   Friend WithEvents btnVorgabewerte_Vorlagen As Quatero.Controls.EvrovanButton
 End Class

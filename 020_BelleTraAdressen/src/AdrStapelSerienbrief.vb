@@ -1,10 +1,10 @@
 Imports System.IO
 Imports System.Text
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datenbank
 Imports Microsoft.Office.Interop
-Imports Belletra.Basis.Controls
+Imports Quatero.Controls
 Imports lorreZo
 
 Public Class AdrStapelSerienbrief
@@ -49,10 +49,10 @@ Public Class AdrStapelSerienbrief
       LoadLastSelectedSerienbrief()
    End Sub
 
-   Private Sub cmbSerienbriefVorlage_BelletraDataGridViewJustInTimeComboCtl_Load(JITDataGridView As BelletraDataGridViewJustInTimeComboCtl) Handles cmbSerienbriefVorlage.BelletraDataGridViewJustInTimeComboCtl_Load
+   Private Sub cmbSerienbriefVorlage_BelletraDataGridViewJustInTimeComboCtl_Load(JITDataGridView As EvrovanDataGridViewJustInTimeComboCtl) Handles cmbSerienbriefVorlage.EvrovanDataGridViewJustInTimeComboCtl_Load
       ' The dropdown grid can load before the table is filled. It then stays empty.
       If m_SerienbriefVorlageDataTable Is Nothing Then Exit Sub
-      JITDataGridView.DataSourceJITDataTable = New BelletraDataGridViewJustInTime.DataSourceJustInTimeDataTable(m_SerienbriefVorlageDataTable)
+      JITDataGridView.DataSourceJITDataTable = New EvrovanDataGridViewJustInTime.DataSourceJustInTimeDataTable(m_SerienbriefVorlageDataTable)
       JITDataGridView.Columns("Bezeichnung").Width = cmbSerienbriefVorlage.Width
       JITDataGridView.Columns("WordVorlage").Width = 350
    End Sub
@@ -62,13 +62,13 @@ Public Class AdrStapelSerienbrief
       If UtilString.IsStringLeer(UserVorlageText) Then
          ' Value and text are stored under separate keys per Gruppe, so each contact group
          ' remembers its own template.
-         cmbSerienbriefVorlage.BelletraJITSelectedValue = Registry.RegistryStr.GetSetting(Registry.RegistrySection.JobSettingsOnlyThisUser, "AdrStapelSelValSerienbriefVorlage" & m_AdrStapelOption.Gruppe)
-         cmbSerienbriefVorlage.BelletraJITSelectedText = Registry.RegistryStr.GetSetting(Registry.RegistrySection.JobSettingsOnlyThisUser, "AdrStapelSelTextSerienbriefVorlage" & m_AdrStapelOption.Gruppe)
+         cmbSerienbriefVorlage.EvrovanJITSelectedValue = Registry.RegistryStr.GetSetting(Registry.RegistrySection.JobSettingsOnlyThisUser, "AdrStapelSelValSerienbriefVorlage" & m_AdrStapelOption.Gruppe)
+         cmbSerienbriefVorlage.EvrovanJITSelectedText = Registry.RegistryStr.GetSetting(Registry.RegistrySection.JobSettingsOnlyThisUser, "AdrStapelSelTextSerienbriefVorlage" & m_AdrStapelOption.Gruppe)
       Else
          ' Single quotes are doubled for the SQL literal. If several templates share the name, TOP
          ' 1 without ORDER BY takes any one of them.
-         cmbSerienbriefVorlage.BelletraJITSelectedValue = UtilString.NZ(Allgemein.AdrConnect.SqlConnector.GetOneValue("SELECT TOP 1 WordVorlage FROM AdressenSerienbriefe WHERE isnull(Bezeichnung,'')='" & UserVorlageText.Replace("'", "''") & "'", False))
-         cmbSerienbriefVorlage.BelletraJITSelectedText = UserVorlageText
+         cmbSerienbriefVorlage.EvrovanJITSelectedValue = UtilString.NZ(Allgemein.AdrConnect.SqlConnector.GetOneValue("SELECT TOP 1 WordVorlage FROM AdressenSerienbriefe WHERE isnull(Bezeichnung,'')='" & UserVorlageText.Replace("'", "''") & "'", False))
+         cmbSerienbriefVorlage.EvrovanJITSelectedText = UserVorlageText
          ' Cleared after use so the name preselects only once.
          UserVorlageText = Nothing
       End If
@@ -76,8 +76,8 @@ Public Class AdrStapelSerienbrief
 
    Private Sub SaveLastSelectedSerienbrief()
       If m_AdrStapelOption Is Nothing Then Exit Sub
-      Registry.RegistryStr.SaveSetting(Registry.RegistrySection.JobSettingsOnlyThisUser, "AdrStapelSelValSerienbriefVorlage" & m_AdrStapelOption.Gruppe, UtilString.NZ(cmbSerienbriefVorlage.BelletraJITSelectedValue))
-      Registry.RegistryStr.SaveSetting(Registry.RegistrySection.JobSettingsOnlyThisUser, "AdrStapelSelTextSerienbriefVorlage" & m_AdrStapelOption.Gruppe, UtilString.NZ(cmbSerienbriefVorlage.BelletraJITSelectedText))
+      Registry.RegistryStr.SaveSetting(Registry.RegistrySection.JobSettingsOnlyThisUser, "AdrStapelSelValSerienbriefVorlage" & m_AdrStapelOption.Gruppe, UtilString.NZ(cmbSerienbriefVorlage.EvrovanJITSelectedValue))
+      Registry.RegistryStr.SaveSetting(Registry.RegistrySection.JobSettingsOnlyThisUser, "AdrStapelSelTextSerienbriefVorlage" & m_AdrStapelOption.Gruppe, UtilString.NZ(cmbSerienbriefVorlage.EvrovanJITSelectedText))
    End Sub
 
    Private Sub btnVorgabewerte_Vorlagen_Click(sender As Object, e As EventArgs) Handles btnVorgabewerte_Vorlagen.Click
@@ -88,7 +88,7 @@ Public Class AdrStapelSerienbrief
    End Sub
 
    Private Sub btnDrucken_Click(sender As Object, e As EventArgs) Handles btnDrucken.Click
-      If UtilString.IsStringLeer(cmbSerienbriefVorlage.BelletraJITSelectedValue) Then
+      If UtilString.IsStringLeer(cmbSerienbriefVorlage.EvrovanJITSelectedValue) Then
          MsgBox("Bitte Vorlage auswählen!", MsgBoxStyle.Exclamation, "Hinweis")
          cmbSerienbriefVorlage.Focus()
          Exit Sub
@@ -215,7 +215,7 @@ Public Class AdrStapelSerienbrief
       Cursor = Cursors.WaitCursor
       Try
          Try
-            Dim strvBuildVorName As String = UtilString.NZ(cmbSerienbriefVorlage.BelletraJITSelectedValue)
+            Dim strvBuildVorName As String = UtilString.NZ(cmbSerienbriefVorlage.EvrovanJITSelectedValue)
 
             Dim ProgPfad As String
             ' A bare file name is searched next to the application first, then in the data path.

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrStapelWord
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -22,9 +22,9 @@ Partial Class AdrStapelWord
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrStapelWord))
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.chkELOÜbergabe = New System.Windows.Forms.CheckBox()
-        Me.btnVorschau = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnDrucken = New Belletra.Basis.Controls.BelletraButton()
-        Me.cmbDokument = New Belletra.Basis.Controls.BelletraMCComboBox()
+        Me.btnVorschau = New Quatero.Controls.EvrovanButton()
+        Me.btnDrucken = New Quatero.Controls.EvrovanButton()
+        Me.cmbDokument = New Quatero.Controls.EvrovanMCComboBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
@@ -82,9 +82,9 @@ Partial Class AdrStapelWord
         Me.btnVorschau.Belletra_BorderRadius = 0
         Me.btnVorschau.Belletra_BorderSize = 1
         Me.btnVorschau.Belletra_UseCustomFlatDesign = False
-        Me.btnVorschau.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.BELLETRABUTTONSIZEOPTION_NORMAL
-        Me.btnVorschau.BelletraClickOnEnter = False
-        Me.btnVorschau.BelletraImageKey = "Vorschau"
+        Me.btnVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnVorschau.EvrovanClickOnEnter = False
+        Me.btnVorschau.EvrovanImageKey = "Vorschau"
         '
         'btnDrucken
         '
@@ -110,9 +110,9 @@ Partial Class AdrStapelWord
         Me.btnDrucken.Belletra_BorderRadius = 0
         Me.btnDrucken.Belletra_BorderSize = 1
         Me.btnDrucken.Belletra_UseCustomFlatDesign = False
-        Me.btnDrucken.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.BELLETRABUTTONSIZEOPTION_NORMAL
-        Me.btnDrucken.BelletraClickOnEnter = False
-        Me.btnDrucken.BelletraImageKey = "Drucken"
+        Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnDrucken.EvrovanClickOnEnter = False
+        Me.btnDrucken.EvrovanImageKey = "Drucken"
         '
         'cmbDokument
         '
@@ -121,7 +121,7 @@ Partial Class AdrStapelWord
         Me.cmbDokument.ArrowBoxColor = System.Drawing.SystemColors.Control
         Me.cmbDokument.ArrowColor = System.Drawing.Color.Black
         Me.cmbDokument.BindedControl = Nothing
-        Me.cmbDokument.BorderStyle = Belletra.Basis.Controls.BelletraMCComboBox.TipiBordi.SINGOLO
+        Me.cmbDokument.BorderStyle = Quatero.Controls.EvrovanMCComboBox.TipiBordi.SINGOLO
         Me.cmbDokument.CharacterCasing = System.Windows.Forms.CharacterCasing.Normal
         Me.cmbDokument.ColumnNum = 4
         Me.cmbDokument.ColumnWidth = "120; 40;100;120"
@@ -134,12 +134,12 @@ Partial Class AdrStapelWord
         Me.cmbDokument.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
         Me.cmbDokument.DropDownBackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(210, Byte), Integer), CType(CType(238, Byte), Integer))
         Me.cmbDokument.DropDownForeColor = System.Drawing.Color.Black
-        Me.cmbDokument.DropDownStyle = Belletra.Basis.Controls.BelletraMCComboBox.CustomDropDownStyle.DROPDOWNLIST
+        Me.cmbDokument.DropDownStyle = Quatero.Controls.EvrovanMCComboBox.CustomDropDownStyle.DROPDOWNLIST
         Me.cmbDokument.DropDownWidth = 400
         Me.cmbDokument.GridLineColor = System.Drawing.Color.LightGray
         Me.cmbDokument.GridLineHorizontal = True
         Me.cmbDokument.GridLineVertical = True
-        Me.cmbDokument.LoadingType = Belletra.Basis.Controls.BelletraMCComboBox.CaricamentoCombo.ST_LISTA
+        Me.cmbDokument.LoadingType = Quatero.Controls.EvrovanMCComboBox.CaricamentoCombo.ST_LISTA
         Me.cmbDokument.Location = New System.Drawing.Point(77, 27)
         Me.cmbDokument.ManagingFastMouseMoving = True
         Me.cmbDokument.ManagingFastMouseMovingInterval = 30
@@ -166,9 +166,9 @@ Partial Class AdrStapelWord
         Me.Controls.Add(Me.GroupBox1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "AdrStapelWord"
-        Me.BelletraFormAutoBackColorEnabled = False
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormAutoBackColorEnabled = False
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.ResumeLayout(False)
@@ -176,9 +176,9 @@ Partial Class AdrStapelWord
     End Sub
 
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents btnDrucken As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents cmbDokument As Belletra.Basis.Controls.BelletraMCComboBox
+    Friend WithEvents btnDrucken As Quatero.Controls.EvrovanButton
+    Friend WithEvents cmbDokument As Quatero.Controls.EvrovanMCComboBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents btnVorschau As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnVorschau As Quatero.Controls.EvrovanButton
     Friend WithEvents chkELOÜbergabe As System.Windows.Forms.CheckBox
 End Class

@@ -1,5 +1,5 @@
 Public Class AdrStapelWord
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
     Implements IAdrStapelForm
 
     Private m_AdrStapelOption As AdrStapelOption

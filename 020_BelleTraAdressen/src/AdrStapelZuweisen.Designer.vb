@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrStapelZuweisen
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -21,15 +21,15 @@ Partial Class AdrStapelZuweisen
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrStapelZuweisen))
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.btnNummernÄndernStapel = New Belletra.Basis.Controls.BelletraButton()
-        Me.dtpZuweisen = New Belletra.Controls.BelletraDateTimePicker()
+        Me.btnNummernÄndernStapel = New Quatero.Controls.EvrovanButton()
+        Me.dtpZuweisen = New Quatero.Controls.EvrovanDateTimePicker()
         Me.chkZuweisen = New System.Windows.Forms.CheckBox()
-        Me.txtZuweisen = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.cmbFeld = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.txtZuweisen = New Quatero.Controls.EvrovanTextBox()
+        Me.cmbFeld = New Quatero.Controls.EvrovanComboBox()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.btnZuweisen = New Belletra.Basis.Controls.BelletraButton()
-        Me.BelletraButton1 = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnZuweisen = New Quatero.Controls.EvrovanButton()
+        Me.BelletraButton1 = New Quatero.Controls.EvrovanButton()
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -77,9 +77,9 @@ Partial Class AdrStapelZuweisen
         Me.btnNummernÄndernStapel.Belletra_BorderRadius = 0
         Me.btnNummernÄndernStapel.Belletra_BorderSize = 1
         Me.btnNummernÄndernStapel.Belletra_UseCustomFlatDesign = False
-        Me.btnNummernÄndernStapel.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnNummernÄndernStapel.BelletraClickOnEnter = False
-        Me.btnNummernÄndernStapel.BelletraImageKey = "Zuweisen"
+        Me.btnNummernÄndernStapel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnNummernÄndernStapel.EvrovanClickOnEnter = False
+        Me.btnNummernÄndernStapel.EvrovanImageKey = "Zuweisen"
         '
         'dtpZuweisen
         '
@@ -90,7 +90,7 @@ Partial Class AdrStapelZuweisen
         Me.dtpZuweisen.Size = New System.Drawing.Size(151, 20)
         Me.dtpZuweisen.TabIndex = 9
         Me.dtpZuweisen.ValueChangedCallback = Nothing
-        Me.dtpZuweisen.BelletraDateTimePickerLevel = Belletra.Controls.BelletraDateTimePicker.BelletraDateTimeLevel.Tage
+        Me.dtpZuweisen.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Tag
         Me.dtpZuweisen.Visible = False
         '
         'chkZuweisen
@@ -110,16 +110,16 @@ Partial Class AdrStapelZuweisen
         Me.txtZuweisen.Name = "txtZuweisen"
         Me.txtZuweisen.Size = New System.Drawing.Size(150, 20)
         Me.txtZuweisen.TabIndex = 7
-        Me.txtZuweisen.BelletraDataBoundProzentBox = False
-        Me.txtZuweisen.BelletraFormatEnabled = False
-        Me.txtZuweisen.BelletraFormatString = "#,##0.00"
-        Me.txtZuweisen.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Numerisch
-        Me.txtZuweisen.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtZuweisen.BelletraOnFocusTextSelected = False
-        Me.txtZuweisen.BelletraProzentAusgabeAktivieren = False
-        Me.txtZuweisen.BelletraProzentText = "0,00000"
-        Me.txtZuweisen.BelletraSetDefaultValue = True
-        Me.txtZuweisen.BelletraWinContextMenuEnabled = True
+        Me.txtZuweisen.EvrovanDataBoundProzentBox = False
+        Me.txtZuweisen.EvrovanFormatEnabled = False
+        Me.txtZuweisen.EvrovanFormatString = "#,##0.00"
+        Me.txtZuweisen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtZuweisen.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtZuweisen.EvrovanOnFocusTextSelected = False
+        Me.txtZuweisen.EvrovanProzentAusgabeAktivieren = False
+        Me.txtZuweisen.EvrovanProzentText = "0,00000"
+        Me.txtZuweisen.EvrovanSetDefaultValue = True
+        Me.txtZuweisen.EvrovanWinContextMenuEnabled = True
         '
         'cmbFeld
         '
@@ -171,9 +171,9 @@ Partial Class AdrStapelZuweisen
         Me.btnZuweisen.Belletra_BorderRadius = 0
         Me.btnZuweisen.Belletra_BorderSize = 1
         Me.btnZuweisen.Belletra_UseCustomFlatDesign = False
-        Me.btnZuweisen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnZuweisen.BelletraClickOnEnter = False
-        Me.btnZuweisen.BelletraImageKey = "Zuweisen"
+        Me.btnZuweisen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnZuweisen.EvrovanClickOnEnter = False
+        Me.btnZuweisen.EvrovanImageKey = "Zuweisen"
         '
         'BelletraButton1
         '
@@ -198,9 +198,9 @@ Partial Class AdrStapelZuweisen
         Me.BelletraButton1.Belletra_BorderRadius = 0
         Me.BelletraButton1.Belletra_BorderSize = 1
         Me.BelletraButton1.Belletra_UseCustomFlatDesign = False
-        Me.BelletraButton1.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.BelletraButton1.BelletraClickOnEnter = False
-        Me.BelletraButton1.BelletraImageKey = "Zuweisen"
+        Me.BelletraButton1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.BelletraButton1.EvrovanClickOnEnter = False
+        Me.BelletraButton1.EvrovanImageKey = "Zuweisen"
         '
         'AdrStapelZuweisen
         '
@@ -210,22 +210,22 @@ Partial Class AdrStapelZuweisen
         Me.Controls.Add(Me.GroupBox1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "AdrStapelZuweisen"
-        Me.BelletraFormAutoBackColorEnabled = False
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormAutoBackColorEnabled = False
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.ResumeLayout(False)
 
     End Sub
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents txtZuweisen As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents cmbFeld As Belletra.Basis.Controls.BelletraComboBox
+    Friend WithEvents txtZuweisen As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents cmbFeld As Quatero.Controls.EvrovanComboBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents btnZuweisen As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents dtpZuweisen As Belletra.Controls.BelletraDateTimePicker
+    Friend WithEvents btnZuweisen As Quatero.Controls.EvrovanButton
+    Friend WithEvents dtpZuweisen As Quatero.Controls.EvrovanDateTimePicker
     Friend WithEvents chkZuweisen As System.Windows.Forms.CheckBox
-    Friend WithEvents btnNummernÄndernStapel As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents BelletraButton1 As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnNummernÄndernStapel As Quatero.Controls.EvrovanButton
+    Friend WithEvents BelletraButton1 As Quatero.Controls.EvrovanButton
 End Class

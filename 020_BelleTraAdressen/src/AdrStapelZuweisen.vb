@@ -1,16 +1,16 @@
 Imports System.Windows.Forms
 Imports System.Text.RegularExpressions
 Imports BelleTra.Adressen.Allgemein
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Forms
 Imports BelleTra.Adressen.Allgemein.AdrConnect
-Imports Belletra.Basis.Controls
+Imports Quatero.Controls
 Imports BelleTra.Adressen.Allgemein.Adresse
 
 Public Class AdrStapelZuweisen
-    Inherits Forms.BelletraForm
+    Inherits Forms.EvrovanForm
     Implements IAdrStapelForm
 
     ''' <summary>
@@ -128,8 +128,8 @@ Public Class AdrStapelZuweisen
                 Return
             End If
 
-            If BelletraMsgBox.Show("Bei allen ausgewählten Adressen dem Feld '" & cmbFeld.Text & "' den Wert '" & GetWert() & "' zuweisen?" _
-                , Basis.Forms.BelletraMsgBoxStyle.JaAuswahl, "Zuweisen", "Nicht zuweisen") <> Forms.BelletraMsgBoxResult.Ja Then
+            If EvrovanMsgBox.Show("Bei allen ausgewählten Adressen dem Feld '" & cmbFeld.Text & "' den Wert '" & GetWert() & "' zuweisen?" _
+                , Quatero.Basis.Forms.EvrovanMsgBoxStyle.JaAuswahl, "Zuweisen", "Nicht zuweisen") <> Forms.EvrovanMsgBoxResult.EvrovanYes Then
                 Return
             End If
 
@@ -137,7 +137,7 @@ Public Class AdrStapelZuweisen
 
             ' This compares the display name before CheckFeldName maps it to a column name.
             If nFeldName = "Nummer" Then
-                BelletraMsgBox.Show("Sie können das Nummernfeld nicht ändern", Basis.Forms.BelletraMsgBoxStyle.OK)
+                EvrovanMsgBox.Show("Sie können das Nummernfeld nicht ändern", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly)
                 Return
             End If
 
@@ -149,9 +149,9 @@ Public Class AdrStapelZuweisen
             Dim nCount As Integer = FelderStapelZuweisen(nFeldName, nWert, nUserDefNummer)
 
             ' The message shows the value in its SQL form, quotes included.
-            BelletraMsgBox.Show("Bei " & nCount & " " & IIf(m_AdrStapelOption.Gruppe = AdrGruppe.Personal, "Personal", "Adresse(n)") & _
+            EvrovanMsgBox.Show("Bei " & nCount & " " & IIf(m_AdrStapelOption.Gruppe = AdrGruppe.Personal, "Personal", "Adresse(n)") & _
                 " wurde dem Feld '" & cmbFeld.Text & "' " & _
-                "der Wert " & nWert & " zugewiesen.", Basis.Forms.BelletraMsgBoxStyle.OK, "Benachrichtigung")
+                "der Wert " & nWert & " zugewiesen.", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly, "Benachrichtigung")
         Catch ex As Exception
             Throw ex
         Finally
@@ -311,9 +311,9 @@ Public Class AdrStapelZuweisen
         ' select 10001 to 79999. If the start is not below the end, no rows come back.
         Dim nTable As DataTable = SQLConnect.GetData("SELECT Nummer FROM Adressen WHERE Nummer>" & nSuchBegin & " AND Nummer< " & nSuchEnde & " And Gruppe=1 ORDER BY NUMMER ASC", False)
 
-        If BelletraMsgBox.Show(String.Format("Es wurden {0} Adressen gefunden.", nTable.Rows.Count.ToString) & " Sollen die Adress-Nummern nun angepasst werden?" & vbNewLine & _
-            "Diese Aktion kann nicht Rückgängig gemacht werden!", Forms.BelletraMsgBoxStyle.JaAuswahl, _
-            "Adressnummern jetzt ändern", "Abbrechen", "Adress-Nummern im Stapel ändern") <> Forms.BelletraMsgBoxResult.Ja Then
+        If EvrovanMsgBox.Show(String.Format("Es wurden {0} Adressen gefunden.", nTable.Rows.Count.ToString) & " Sollen die Adress-Nummern nun angepasst werden?" & vbNewLine & _
+            "Diese Aktion kann nicht Rückgängig gemacht werden!", Forms.EvrovanMsgBoxStyle.JaAuswahl, _
+            "Adressnummern jetzt ändern", "Abbrechen", "Adress-Nummern im Stapel ändern") <> Forms.EvrovanMsgBoxResult.EvrovanYes Then
             Return
         End If
 
@@ -332,7 +332,7 @@ Public Class AdrStapelZuweisen
         FA.UpdateUI()
 
         ' The backup runs after the progress window is shown and before the first number changes.
-        Basis.Datenbank.SQLConnect.DoSqlUtilBackup()
+        Quatero.Basis.Datenbank.SQLConnect.DoSqlUtilBackup()
 
         Dim nNewNummer As Long = nGrenze
 
@@ -391,9 +391,9 @@ Public Class AdrStapelZuweisen
 
         Dim nTable As DataTable = SQLConnect.GetData("SELECT Nummer FROM Adressen WHERE Nummer>" & nSuchBegin & " AND Nummer< " & nSuchEnde & " And Gruppe=1 ORDER BY NUMMER ASC", False)
 
-        If BelletraMsgBox.Show(String.Format("Es wurden {0} Adressen gefunden.", nTable.Rows.Count.ToString) & " Sollen die Adress-Nummern nun angepasst werden?" & vbNewLine & _
-                        "Diese Aktion kann nicht Rückgängig gemacht werden!", Forms.BelletraMsgBoxStyle.JaAuswahl, _
-                        "Adressnummern jetzt ändern", "Abbrechen", "Adress-Nummern im Stapel ändern") <> Forms.BelletraMsgBoxResult.Ja Then
+        If EvrovanMsgBox.Show(String.Format("Es wurden {0} Adressen gefunden.", nTable.Rows.Count.ToString) & " Sollen die Adress-Nummern nun angepasst werden?" & vbNewLine & _
+                        "Diese Aktion kann nicht Rückgängig gemacht werden!", Forms.EvrovanMsgBoxStyle.JaAuswahl, _
+                        "Adressnummern jetzt ändern", "Abbrechen", "Adress-Nummern im Stapel ändern") <> Forms.EvrovanMsgBoxResult.EvrovanYes Then
             Return
         End If
 
@@ -409,7 +409,7 @@ Public Class AdrStapelZuweisen
         FA.Show()
         FA.UpdateUI()
 
-        Basis.Datenbank.SQLConnect.DoSqlUtilBackup()
+        Quatero.Basis.Datenbank.SQLConnect.DoSqlUtilBackup()
 
         Dim i As Integer = 0
 

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrStatistikDrucken
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Form überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -21,18 +21,18 @@ Partial Class AdrStatistikDrucken
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrStatistikDrucken))
-        Me.BelletraGroupBox1 = New Belletra.Basis.Controls.BelletraGroupBox()
-        Me.ctlEingDatum = New Belletra.Controls.ctlEingrenzDatumVonBis()
-        Me.dtpDatumBis = New Belletra.Controls.BelletraDateTimePicker()
-        Me.dtpDatumVon = New Belletra.Controls.BelletraDateTimePicker()
+        Me.BelletraGroupBox1 = New Quatero.Controls.EvrovanGroupBox()
+        Me.ctlEingDatum = New Quatero.Controls.ctlEingrenzDatumVonBis()
+        Me.dtpDatumBis = New Quatero.Controls.EvrovanDateTimePicker()
+        Me.dtpDatumVon = New Quatero.Controls.EvrovanDateTimePicker()
         Me.Label13 = New System.Windows.Forms.Label()
-        Me.BelletraLabel1 = New Belletra.Basis.Controls.BelletraLabel()
-        Me.btnVorschau = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnDrucken = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnAbbrechen = New Belletra.Basis.Controls.BelletraButton()
-        Me.BelletraLabel2 = New Belletra.Basis.Controls.BelletraLabel()
+        Me.BelletraLabel1 = New Quatero.Controls.EvrovanLabel()
+        Me.btnVorschau = New Quatero.Controls.EvrovanButton()
+        Me.btnDrucken = New Quatero.Controls.EvrovanButton()
+        Me.btnAbbrechen = New Quatero.Controls.EvrovanButton()
+        Me.BelletraLabel2 = New Quatero.Controls.EvrovanLabel()
         Me.ctlVorlage = New lorreZo.LorreZoVorlageAuswahl()
-        Me.btnFormulartypErstellen = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnFormulartypErstellen = New Quatero.Controls.EvrovanButton()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.BelletraGroupBox1.SuspendLayout()
         Me.SuspendLayout()
@@ -50,7 +50,7 @@ Partial Class AdrStatistikDrucken
         Me.BelletraGroupBox1.Location = New System.Drawing.Point(12, 12)
         Me.BelletraGroupBox1.Name = "BelletraGroupBox1"
         Me.BelletraGroupBox1.Size = New System.Drawing.Size(357, 92)
-        Me.BelletraGroupBox1.BelletraScalingEnabled = True
+        Me.BelletraGroupBox1.EvrovanScalingEnabled = True
         Me.BelletraGroupBox1.TabIndex = 0
         Me.BelletraGroupBox1.TabStop = False
         Me.BelletraGroupBox1.Text = "Eingrenzung"
@@ -105,7 +105,7 @@ Partial Class AdrStatistikDrucken
         Me.BelletraLabel1.Size = New System.Drawing.Size(38, 13)
         Me.BelletraLabel1.TabIndex = 0
         Me.BelletraLabel1.Text = "Datum"
-        Me.BelletraLabel1.BelletraWährungAnzeigen = False
+        Me.BelletraLabel1.EvrovanWährungAnzeigen = False
         '
         'btnVorschau
         '
@@ -119,9 +119,9 @@ Partial Class AdrStatistikDrucken
         Me.btnVorschau.Text = "Vorschau"
         Me.btnVorschau.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.btnVorschau.UseVisualStyleBackColor = True
-        Me.btnVorschau.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnVorschau.BelletraClickOnEnter = False
-        Me.btnVorschau.BelletraImageKey = "Vorschau"
+        Me.btnVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnVorschau.EvrovanClickOnEnter = False
+        Me.btnVorschau.EvrovanImageKey = "Vorschau"
         '
         'btnDrucken
         '
@@ -135,9 +135,9 @@ Partial Class AdrStatistikDrucken
         Me.btnDrucken.Text = "Drucken"
         Me.btnDrucken.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.btnDrucken.UseVisualStyleBackColor = True
-        Me.btnDrucken.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnDrucken.BelletraClickOnEnter = False
-        Me.btnDrucken.BelletraImageKey = "Drucken"
+        Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnDrucken.EvrovanClickOnEnter = False
+        Me.btnDrucken.EvrovanImageKey = "Drucken"
         '
         'btnAbbrechen
         '
@@ -150,9 +150,9 @@ Partial Class AdrStatistikDrucken
         Me.btnAbbrechen.Text = "Abbrechen"
         Me.btnAbbrechen.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.btnAbbrechen.UseVisualStyleBackColor = True
-        Me.btnAbbrechen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnAbbrechen.BelletraClickOnEnter = False
-        Me.btnAbbrechen.BelletraImageKey = ""
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnAbbrechen.EvrovanClickOnEnter = False
+        Me.btnAbbrechen.EvrovanImageKey = ""
         '
         'BelletraLabel2
         '
@@ -162,7 +162,7 @@ Partial Class AdrStatistikDrucken
         Me.BelletraLabel2.Size = New System.Drawing.Size(43, 13)
         Me.BelletraLabel2.TabIndex = 7
         Me.BelletraLabel2.Text = "Vorlage"
-        Me.BelletraLabel2.BelletraWährungAnzeigen = False
+        Me.BelletraLabel2.EvrovanWährungAnzeigen = False
         '
         'ctlVorlage
         '
@@ -172,7 +172,7 @@ Partial Class AdrStatistikDrucken
         Me.ctlVorlage.Size = New System.Drawing.Size(164, 22)
         Me.ctlVorlage.TabIndex = 8
         Me.ToolTip1.SetToolTip(Me.ctlVorlage, "Vorlage bearbeiten")
-        Me.ctlVorlage.BelletraDatenpfad = Nothing
+        Me.ctlVorlage.EvrovanDatenpfad = Nothing
         Me.ctlVorlage.belletraFormNummer = 6300
         Me.ctlVorlage.BelletraLokalerPfad = Nothing
         Me.ctlVorlage.belletraNurVorlagenDerFormNummer = False
@@ -187,9 +187,9 @@ Partial Class AdrStatistikDrucken
         Me.btnFormulartypErstellen.Text = "Formulartyp erstellen"
         Me.btnFormulartypErstellen.UseVisualStyleBackColor = True
         Me.btnFormulartypErstellen.Visible = False
-        Me.btnFormulartypErstellen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Small
-        Me.btnFormulartypErstellen.BelletraClickOnEnter = False
-        Me.btnFormulartypErstellen.BelletraImageKey = Nothing
+        Me.btnFormulartypErstellen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnFormulartypErstellen.EvrovanClickOnEnter = False
+        Me.btnFormulartypErstellen.EvrovanImageKey = Nothing
         '
         'AdrStatistikDrucken
         '
@@ -207,8 +207,8 @@ Partial Class AdrStatistikDrucken
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "AdrStatistikDrucken"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.Text = "Statistik drucken"
         Me.BelletraGroupBox1.ResumeLayout(False)
         Me.BelletraGroupBox1.PerformLayout()
@@ -217,17 +217,17 @@ Partial Class AdrStatistikDrucken
 
     End Sub
 
-    Friend WithEvents BelletraGroupBox1 As Belletra.Basis.Controls.BelletraGroupBox
-    Friend WithEvents btnVorschau As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnDrucken As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnAbbrechen As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents BelletraLabel1 As Belletra.Basis.Controls.BelletraLabel
-    Friend WithEvents ctlEingDatum As Belletra.Controls.ctlEingrenzDatumVonBis
-    Friend WithEvents dtpDatumBis As Belletra.Controls.BelletraDateTimePicker
-    Friend WithEvents dtpDatumVon As Belletra.Controls.BelletraDateTimePicker
+    Friend WithEvents BelletraGroupBox1 As Quatero.Controls.EvrovanGroupBox
+    Friend WithEvents btnVorschau As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnDrucken As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnAbbrechen As Quatero.Controls.EvrovanButton
+    Friend WithEvents BelletraLabel1 As Quatero.Controls.EvrovanLabel
+    Friend WithEvents ctlEingDatum As Quatero.Controls.ctlEingrenzDatumVonBis
+    Friend WithEvents dtpDatumBis As Quatero.Controls.EvrovanDateTimePicker
+    Friend WithEvents dtpDatumVon As Quatero.Controls.EvrovanDateTimePicker
     Friend WithEvents Label13 As System.Windows.Forms.Label
-    Friend WithEvents BelletraLabel2 As Belletra.Basis.Controls.BelletraLabel
+    Friend WithEvents BelletraLabel2 As Quatero.Controls.EvrovanLabel
     Friend WithEvents ctlVorlage As lorreZo.LorreZoVorlageAuswahl
-    Friend WithEvents btnFormulartypErstellen As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnFormulartypErstellen As Quatero.Controls.EvrovanButton
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
 End Class

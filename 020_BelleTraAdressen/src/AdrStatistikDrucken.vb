@@ -1,16 +1,16 @@
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis
 Imports Belletra.Adressen.Allgemein
 Imports BelleTra.Basis.ListControls
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Controls
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Controls
 Imports Belletra.Faktura.Access
 ''' <summary>
 ''' Print dialog for address statistics. DialogResult is OK only after Vorschau or Drucken,
 ''' otherwise Cancel.
 ''' </summary>
 Public Class AdrStatistikDrucken
-    Inherits BelletraForm
+    Inherits EvrovanForm
 #Region "Declarations"
     Private m_AdrDruck As AdrDrucken
 #End Region
@@ -29,8 +29,8 @@ Public Class AdrStatistikDrucken
 #Region "Form Initialize"
     Private Sub AdrStatistikDrucken_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         'Vorlagen Pfad zuweisen
-        ctlVorlage.BelletraDatenpfad = Basis.App.ProgPfad.DatenPfad
-        ctlVorlage.BelletraLokalerPfad = Basis.App.ProgPfad.LokalerPfad
+        ctlVorlage.EvrovanDatenpfad = Quatero.Basis.App.ProgPfad.DatenPfad
+        ctlVorlage.BelletraLokalerPfad = Quatero.Basis.App.ProgPfad.LokalerPfad
     End Sub
     Private Sub AdrStatistikDrucken_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Every other way of closing, such as Abbrechen or the window close box, reports Cancel to
@@ -56,7 +56,7 @@ Public Class AdrStatistikDrucken
 
 #Region "Formular drucken"
     Private Sub Drucken(ByVal nVorschau As Boolean)
-        Dim DateRange As Basis.Datentypen.DateRange = Me.ctlEingDatum.GetEingrenzung
+        Dim DateRange As Quatero.Basis.Datentypen.DateRange = Me.ctlEingDatum.GetEingrenzung
 
         ' OK has to be set before Close, or FormClosed turns the result into Cancel. Preview and
         ' print both confirm the dialog.

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrVorgabeSMS
-    Inherits Belletra.Basis.Vorgaben.VorgabeForm
+    Inherits Quatero.Basis.Vorgaben.VorgabeForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -20,14 +20,14 @@ Partial Class AdrVorgabeSMS
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.btnVerbindungsnachweis = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnTesten = New Belletra.Basis.Controls.BelletraButton()
-        Me.BelletraLabel3 = New Belletra.Basis.Controls.BelletraLabel()
-        Me.txtSenderNr = New Belletra.Basis.Vorgaben.VorgabeTextBox()
-        Me.BelletraLabel2 = New Belletra.Basis.Controls.BelletraLabel()
-        Me.txtKennwort = New Belletra.Basis.Vorgaben.VorgabeTextBox()
-        Me.BelletraLabel1 = New Belletra.Basis.Controls.BelletraLabel()
-        Me.txtBenutzerName = New Belletra.Basis.Vorgaben.VorgabeTextBox()
+        Me.btnVerbindungsnachweis = New Quatero.Controls.EvrovanButton()
+        Me.btnTesten = New Quatero.Controls.EvrovanButton()
+        Me.BelletraLabel3 = New Quatero.Controls.EvrovanLabel()
+        Me.txtSenderNr = New Quatero.Basis.Vorgaben.VorgabeTextBox()
+        Me.BelletraLabel2 = New Quatero.Controls.EvrovanLabel()
+        Me.txtKennwort = New Quatero.Basis.Vorgaben.VorgabeTextBox()
+        Me.BelletraLabel1 = New Quatero.Controls.EvrovanLabel()
+        Me.txtBenutzerName = New Quatero.Basis.Vorgaben.VorgabeTextBox()
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -69,9 +69,9 @@ Partial Class AdrVorgabeSMS
         Me.btnVerbindungsnachweis.Belletra_BorderRadius = 0
         Me.btnVerbindungsnachweis.Belletra_BorderSize = 1
         Me.btnVerbindungsnachweis.Belletra_UseCustomFlatDesign = False
-        Me.btnVerbindungsnachweis.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.SmallSize
-        Me.btnVerbindungsnachweis.BelletraClickOnEnter = False
-        Me.btnVerbindungsnachweis.BelletraImageKey = Nothing
+        Me.btnVerbindungsnachweis.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnVerbindungsnachweis.EvrovanClickOnEnter = False
+        Me.btnVerbindungsnachweis.EvrovanImageKey = Nothing
         '
         'btnTesten
         '
@@ -92,9 +92,9 @@ Partial Class AdrVorgabeSMS
         Me.btnTesten.Belletra_BorderRadius = 0
         Me.btnTesten.Belletra_BorderSize = 1
         Me.btnTesten.Belletra_UseCustomFlatDesign = False
-        Me.btnTesten.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.SmallSize
-        Me.btnTesten.BelletraClickOnEnter = False
-        Me.btnTesten.BelletraImageKey = Nothing
+        Me.btnTesten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnTesten.EvrovanClickOnEnter = False
+        Me.btnTesten.EvrovanImageKey = Nothing
         '
         'BelletraLabel3
         '
@@ -104,7 +104,7 @@ Partial Class AdrVorgabeSMS
         Me.BelletraLabel3.TabIndex = 11
         Me.BelletraLabel3.Text = "SenderNr"
         Me.BelletraLabel3.TextAlign = System.Drawing.ContentAlignment.TopRight
-        Me.BelletraLabel3.BelletraWährungAnzeigen = False
+        Me.BelletraLabel3.EvrovanWährungAnzeigen = False
         '
         'txtSenderNr
         '
@@ -112,12 +112,12 @@ Partial Class AdrVorgabeSMS
         Me.txtSenderNr.Name = "txtSenderNr"
         Me.txtSenderNr.Size = New System.Drawing.Size(128, 20)
         Me.txtSenderNr.TabIndex = 10
-        Me.txtSenderNr.BelletraDataBoundAutoReplaceBlanks = False
+        Me.txtSenderNr.EvrovanDataBoundAutoReplaceBlanks = False
         Me.txtSenderNr.VorgabeDefaultValue = Nothing
         Me.txtSenderNr.VorgabeInfoText = "Die Absender Telefonnummer beim senden der SMS."
         Me.txtSenderNr.VorgabeKey = "DORDERELOnline_SenderNr"
-        Me.txtSenderNr.VorgabeRegistrySection = Belletra.Basis.Registry.RegistrySection.Common
-        Me.txtSenderNr.VorgabeTyp = Belletra.Basis.Vorgaben.VorgabeType.Only_Client
+        Me.txtSenderNr.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Common
+        Me.txtSenderNr.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Only_Client
         '
         'BelletraLabel2
         '
@@ -127,7 +127,7 @@ Partial Class AdrVorgabeSMS
         Me.BelletraLabel2.TabIndex = 9
         Me.BelletraLabel2.Text = "Passwort"
         Me.BelletraLabel2.TextAlign = System.Drawing.ContentAlignment.TopRight
-        Me.BelletraLabel2.BelletraWährungAnzeigen = False
+        Me.BelletraLabel2.EvrovanWährungAnzeigen = False
         '
         'txtKennwort
         '
@@ -135,12 +135,12 @@ Partial Class AdrVorgabeSMS
         Me.txtKennwort.Name = "txtKennwort"
         Me.txtKennwort.Size = New System.Drawing.Size(128, 20)
         Me.txtKennwort.TabIndex = 8
-        Me.txtKennwort.BelletraDataBoundAutoReplaceBlanks = False
+        Me.txtKennwort.EvrovanDataBoundAutoReplaceBlanks = False
         Me.txtKennwort.VorgabeDefaultValue = Nothing
         Me.txtKennwort.VorgabeInfoText = "Passwort für den Zugang am Zalrezo SMS-Server"
         Me.txtKennwort.VorgabeKey = "DORDERELOnline_Password"
-        Me.txtKennwort.VorgabeRegistrySection = Belletra.Basis.Registry.RegistrySection.Common
-        Me.txtKennwort.VorgabeTyp = Belletra.Basis.Vorgaben.VorgabeType.Only_Client
+        Me.txtKennwort.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Common
+        Me.txtKennwort.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Only_Client
         '
         'BelletraLabel1
         '
@@ -150,7 +150,7 @@ Partial Class AdrVorgabeSMS
         Me.BelletraLabel1.TabIndex = 7
         Me.BelletraLabel1.Text = "Benutzername"
         Me.BelletraLabel1.TextAlign = System.Drawing.ContentAlignment.TopRight
-        Me.BelletraLabel1.BelletraWährungAnzeigen = False
+        Me.BelletraLabel1.EvrovanWährungAnzeigen = False
         '
         'txtBenutzerName
         '
@@ -158,12 +158,12 @@ Partial Class AdrVorgabeSMS
         Me.txtBenutzerName.Name = "txtBenutzerName"
         Me.txtBenutzerName.Size = New System.Drawing.Size(128, 20)
         Me.txtBenutzerName.TabIndex = 6
-        Me.txtBenutzerName.BelletraDataBoundAutoReplaceBlanks = False
+        Me.txtBenutzerName.EvrovanDataBoundAutoReplaceBlanks = False
         Me.txtBenutzerName.VorgabeDefaultValue = Nothing
         Me.txtBenutzerName.VorgabeInfoText = "Benutzername für den Zugang am Zalrezo SMS-Server."
         Me.txtBenutzerName.VorgabeKey = "DORDERELOnline_Username"
-        Me.txtBenutzerName.VorgabeRegistrySection = Belletra.Basis.Registry.RegistrySection.Common
-        Me.txtBenutzerName.VorgabeTyp = Belletra.Basis.Vorgaben.VorgabeType.Only_Client
+        Me.txtBenutzerName.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Common
+        Me.txtBenutzerName.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Only_Client
         '
         'AdrVorgabeSMS
         '
@@ -171,9 +171,9 @@ Partial Class AdrVorgabeSMS
         Me.ClientSize = New System.Drawing.Size(518, 374)
         Me.Controls.Add(Me.GroupBox1)
         Me.Name = "AdrVorgabeSMS"
-        Me.BelletraFormAutoBackColorEnabled = False
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormAutoBackColorEnabled = False
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.ResumeLayout(False)
@@ -181,12 +181,12 @@ Partial Class AdrVorgabeSMS
     End Sub
 
     Friend WithEvents GroupBox1 As GroupBox
-    Friend WithEvents btnVerbindungsnachweis As Basis.Controls.BelletraButton
-    Friend WithEvents btnTesten As Basis.Controls.BelletraButton
-    Friend WithEvents BelletraLabel3 As Basis.Controls.BelletraLabel
-    Friend WithEvents txtSenderNr As Basis.Vorgaben.VorgabeTextBox
-    Friend WithEvents BelletraLabel2 As Basis.Controls.BelletraLabel
-    Friend WithEvents txtKennwort As Basis.Vorgaben.VorgabeTextBox
-    Friend WithEvents BelletraLabel1 As Basis.Controls.BelletraLabel
-    Friend WithEvents txtBenutzerName As Basis.Vorgaben.VorgabeTextBox
+    Friend WithEvents btnVerbindungsnachweis As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnTesten As Quatero.Controls.EvrovanButton
+    Friend WithEvents BelletraLabel3 As Quatero.Controls.EvrovanLabel
+    Friend WithEvents txtSenderNr As Quatero.Basis.Vorgaben.VorgabeTextBox
+    Friend WithEvents BelletraLabel2 As Quatero.Controls.EvrovanLabel
+    Friend WithEvents txtKennwort As Quatero.Basis.Vorgaben.VorgabeTextBox
+    Friend WithEvents BelletraLabel1 As Quatero.Controls.EvrovanLabel
+    Friend WithEvents txtBenutzerName As Quatero.Basis.Vorgaben.VorgabeTextBox
 End Class

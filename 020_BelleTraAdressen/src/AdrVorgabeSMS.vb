@@ -1,5 +1,5 @@
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.Controls
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Controls
 Public Class AdrVorgabeSMS
 
 

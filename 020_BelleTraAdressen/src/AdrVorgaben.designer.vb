@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrVorgaben
-    Inherits Basis.Vorgaben.VorgabeForm
+    Inherits Quatero.Basis.Vorgaben.VorgabeForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -19,30 +19,30 @@ Partial Class AdrVorgaben
     'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.GroupBox1 = New Belletra.Basis.Vorgaben.VorgabeRadGroup()
+        Me.GroupBox1 = New Quatero.Basis.Vorgaben.VorgabeRadGroup()
         Me.Label11 = New System.Windows.Forms.Label()
         Me.Label14 = New System.Windows.Forms.Label()
-        Me.chkAdrBaumSuchergebnisse = New Belletra.Basis.Vorgaben.VorgabeCheckBox()
-        Me.VorgabeCheckBox6 = New Belletra.Basis.Vorgaben.VorgabeCheckBox()
+        Me.chkAdrBaumSuchergebnisse = New Quatero.Basis.Vorgaben.VorgabeCheckBox()
+        Me.VorgabeCheckBox6 = New Quatero.Basis.Vorgaben.VorgabeCheckBox()
         Me.Label12 = New System.Windows.Forms.Label()
-        Me.VorgabeCheckBox4 = New Belletra.Basis.Vorgaben.VorgabeCheckBox()
+        Me.VorgabeCheckBox4 = New Quatero.Basis.Vorgaben.VorgabeCheckBox()
         Me.Label6 = New System.Windows.Forms.Label()
-        Me.VorgabeCheckBox1 = New Belletra.Basis.Vorgaben.VorgabeCheckBox()
+        Me.VorgabeCheckBox1 = New Quatero.Basis.Vorgaben.VorgabeCheckBox()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.cmbAdressbaumeigenschaften = New Belletra.Basis.Vorgaben.VorgabeComboBox()
+        Me.cmbAdressbaumeigenschaften = New Quatero.Basis.Vorgaben.VorgabeComboBox()
         Me.Label16 = New System.Windows.Forms.Label()
-        Me.chkAdressenZählen = New Belletra.Basis.Vorgaben.VorgabeCheckBox()
+        Me.chkAdressenZählen = New Quatero.Basis.Vorgaben.VorgabeCheckBox()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.cmbVorgSuchFelder = New Belletra.Basis.Vorgaben.VorgabeComboBox()
+        Me.cmbVorgSuchFelder = New Quatero.Basis.Vorgaben.VorgabeComboBox()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.Label10 = New System.Windows.Forms.Label()
-        Me.cmbAdrBaumSortierung = New Belletra.Basis.Vorgaben.VorgabeComboBox()
+        Me.cmbAdrBaumSortierung = New Quatero.Basis.Vorgaben.VorgabeComboBox()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.VorgabeCheckBox3 = New Belletra.Basis.Vorgaben.VorgabeCheckBox()
+        Me.VorgabeCheckBox3 = New Quatero.Basis.Vorgaben.VorgabeCheckBox()
         Me.Label8 = New System.Windows.Forms.Label()
-        Me.CheckBox1 = New Belletra.Basis.Vorgaben.VorgabeCheckBox()
+        Me.CheckBox1 = New Quatero.Basis.Vorgaben.VorgabeCheckBox()
         Me.Label5 = New System.Windows.Forms.Label()
-        Me.cmbAdressbaumansicht = New Belletra.Basis.Vorgaben.VorgabeComboBox()
+        Me.cmbAdressbaumansicht = New Quatero.Basis.Vorgaben.VorgabeComboBox()
         Me.GroupBox1.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
         Me.SuspendLayout()
@@ -74,9 +74,9 @@ Partial Class AdrVorgaben
         Me.GroupBox1.VorgabeDefaultValue = Nothing
         Me.GroupBox1.VorgabeInfoText = Nothing
         Me.GroupBox1.VorgabeKey = Nothing
-        Me.GroupBox1.VorgabeRegistrySection = Belletra.Basis.Registry.RegistrySection.Vorgaben
+        Me.GroupBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Vorgaben
         Me.GroupBox1.VorgabeSelectedValue = -1
-        Me.GroupBox1.VorgabeTyp = Belletra.Basis.Vorgaben.VorgabeType.NormalVorgabe
+        Me.GroupBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.NormalVorgabe
         '
         'Label11
         '
@@ -108,8 +108,8 @@ Partial Class AdrVorgaben
         Me.chkAdrBaumSuchergebnisse.VorgabeInfoText = "Bei Auswahl werden direkt alle Suchergebnisse im Adressbaum angezeigt, auch wenn " & _
             "mehr als eine Adresse gefunden wird. "
         Me.chkAdrBaumSuchergebnisse.VorgabeKey = "AdrBaumSuchergebnisse"
-        Me.chkAdrBaumSuchergebnisse.VorgabeRegistrySection = Belletra.Basis.Registry.RegistrySection.Programmeinstellungen
-        Me.chkAdrBaumSuchergebnisse.VorgabeTyp = Belletra.Basis.Vorgaben.VorgabeType.BenutzerVorgabe
+        Me.chkAdrBaumSuchergebnisse.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programmeinstellungen
+        Me.chkAdrBaumSuchergebnisse.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.BenutzerVorgabe
         '
         'VorgabeCheckBox6
         '
@@ -123,8 +123,8 @@ Partial Class AdrVorgaben
         Me.VorgabeCheckBox6.VorgabeInfoText = "Ob beim Anlegen einer Adresse der Adressgruppen Auswahldialog angezeigt werden so" & _
             "ll. Gilt nur wenn Eigener Nummernkreis für Adressgruppen aktiv. "
         Me.VorgabeCheckBox6.VorgabeKey = "AdrUnterGruppeAuswahl_NichtMehrAnzeigen"
-        Me.VorgabeCheckBox6.VorgabeRegistrySection = Belletra.Basis.Registry.RegistrySection.Programmeinstellungen
-        Me.VorgabeCheckBox6.VorgabeTyp = Belletra.Basis.Vorgaben.VorgabeType.BenutzerVorgabe
+        Me.VorgabeCheckBox6.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programmeinstellungen
+        Me.VorgabeCheckBox6.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.BenutzerVorgabe
         '
         'Label12
         '
@@ -146,8 +146,8 @@ Partial Class AdrVorgaben
         Me.VorgabeCheckBox4.VorgabeDefaultValue = "1"
         Me.VorgabeCheckBox4.VorgabeInfoText = "Bei Auswahl wird bei der Adresssuche auch nach Wortteilen gesucht."
         Me.VorgabeCheckBox4.VorgabeKey = "BaumUngenaueSuche"
-        Me.VorgabeCheckBox4.VorgabeRegistrySection = Belletra.Basis.Registry.RegistrySection.Programmeinstellungen
-        Me.VorgabeCheckBox4.VorgabeTyp = Belletra.Basis.Vorgaben.VorgabeType.BenutzerVorgabe
+        Me.VorgabeCheckBox4.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programmeinstellungen
+        Me.VorgabeCheckBox4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.BenutzerVorgabe
         '
         'Label6
         '
@@ -169,8 +169,8 @@ Partial Class AdrVorgaben
         Me.VorgabeCheckBox1.VorgabeDefaultValue = "0"
         Me.VorgabeCheckBox1.VorgabeInfoText = "Interessenbaum ist komplett aufgeklappt beim öffnen des Formulars."
         Me.VorgabeCheckBox1.VorgabeKey = "InteressenBaumAufgeklappt"
-        Me.VorgabeCheckBox1.VorgabeRegistrySection = Belletra.Basis.Registry.RegistrySection.Programmeinstellungen
-        Me.VorgabeCheckBox1.VorgabeTyp = Belletra.Basis.Vorgaben.VorgabeType.BenutzerVorgabe
+        Me.VorgabeCheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programmeinstellungen
+        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.BenutzerVorgabe
         '
         'Label2
         '
@@ -189,13 +189,13 @@ Partial Class AdrVorgaben
         Me.cmbAdressbaumeigenschaften.Name = "cmbAdressbaumeigenschaften"
         Me.cmbAdressbaumeigenschaften.Size = New System.Drawing.Size(176, 21)
         Me.cmbAdressbaumeigenschaften.TabIndex = 26
-        Me.cmbAdressbaumeigenschaften.VorgabeComboBoxValue = Belletra.Basis.Vorgaben.VorgabeComboBoxValue.Short
+        Me.cmbAdressbaumeigenschaften.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Short
         Me.cmbAdressbaumeigenschaften.VorgabeDefaultValue = "0"
         Me.cmbAdressbaumeigenschaften.VorgabeInfoText = "Auswahl ob alle Baumäste zu einer Adresse angezeigt werden sollen oder nur verwend" & _
             "ete Äste."
         Me.cmbAdressbaumeigenschaften.VorgabeKey = "Suche_DetailsBaumAnsicht"
-        Me.cmbAdressbaumeigenschaften.VorgabeRegistrySection = Belletra.Basis.Registry.RegistrySection.Programmeinstellungen
-        Me.cmbAdressbaumeigenschaften.VorgabeTyp = Belletra.Basis.Vorgaben.VorgabeType.BenutzerVorgabe
+        Me.cmbAdressbaumeigenschaften.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programmeinstellungen
+        Me.cmbAdressbaumeigenschaften.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.BenutzerVorgabe
         '
         'Label16
         '
@@ -217,8 +217,8 @@ Partial Class AdrVorgaben
         Me.chkAdressenZählen.VorgabeDefaultValue = "1"
         Me.chkAdressenZählen.VorgabeInfoText = "Beim Aufbau des Adressbaumes die bereits verarbeiteten Adressen hochzählen."
         Me.chkAdressenZählen.VorgabeKey = "SucheBaum_AdressenHochzaehlen"
-        Me.chkAdressenZählen.VorgabeRegistrySection = Belletra.Basis.Registry.RegistrySection.Programmeinstellungen
-        Me.chkAdressenZählen.VorgabeTyp = Belletra.Basis.Vorgaben.VorgabeType.BenutzerVorgabe
+        Me.chkAdressenZählen.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programmeinstellungen
+        Me.chkAdressenZählen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.BenutzerVorgabe
         '
         'Label3
         '
@@ -237,12 +237,12 @@ Partial Class AdrVorgaben
         Me.cmbVorgSuchFelder.Name = "cmbVorgSuchFelder"
         Me.cmbVorgSuchFelder.Size = New System.Drawing.Size(176, 21)
         Me.cmbVorgSuchFelder.TabIndex = 8
-        Me.cmbVorgSuchFelder.VorgabeComboBoxValue = Belletra.Basis.Vorgaben.VorgabeComboBoxValue.Short
+        Me.cmbVorgSuchFelder.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Short
         Me.cmbVorgSuchFelder.VorgabeDefaultValue = "0"
         Me.cmbVorgSuchFelder.VorgabeInfoText = "Auswahl welche Felder bei der Baum und Erweitertensuche durchsucht werden sollen."
         Me.cmbVorgSuchFelder.VorgabeKey = "Suche_FelderOption"
-        Me.cmbVorgSuchFelder.VorgabeRegistrySection = Belletra.Basis.Registry.RegistrySection.Programmeinstellungen
-        Me.cmbVorgSuchFelder.VorgabeTyp = Belletra.Basis.Vorgaben.VorgabeType.BenutzerVorgabe
+        Me.cmbVorgSuchFelder.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programmeinstellungen
+        Me.cmbVorgSuchFelder.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.BenutzerVorgabe
         '
         'GroupBox2
         '
@@ -281,12 +281,12 @@ Partial Class AdrVorgaben
         Me.cmbAdrBaumSortierung.Name = "cmbAdrBaumSortierung"
         Me.cmbAdrBaumSortierung.Size = New System.Drawing.Size(176, 21)
         Me.cmbAdrBaumSortierung.TabIndex = 40
-        Me.cmbAdrBaumSortierung.VorgabeComboBoxValue = Belletra.Basis.Vorgaben.VorgabeComboBoxValue.Short
+        Me.cmbAdrBaumSortierung.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Short
         Me.cmbAdrBaumSortierung.VorgabeDefaultValue = "0"
         Me.cmbAdrBaumSortierung.VorgabeInfoText = "Auswahl nach was das Suchergebnis im Baum sortiert werden soll."
         Me.cmbAdrBaumSortierung.VorgabeKey = "AdrSucheBaumSort"
-        Me.cmbAdrBaumSortierung.VorgabeRegistrySection = Belletra.Basis.Registry.RegistrySection.Programmeinstellungen
-        Me.cmbAdrBaumSortierung.VorgabeTyp = Belletra.Basis.Vorgaben.VorgabeType.NormalVorgabe
+        Me.cmbAdrBaumSortierung.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programmeinstellungen
+        Me.cmbAdrBaumSortierung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.NormalVorgabe
         '
         'Label4
         '
@@ -310,8 +310,8 @@ Partial Class AdrVorgaben
         Me.VorgabeCheckBox3.VorgabeDefaultValue = "0"
         Me.VorgabeCheckBox3.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox3.VorgabeKey = "Adr_NeueNummerUntergruppenSpez"
-        Me.VorgabeCheckBox3.VorgabeRegistrySection = Belletra.Basis.Registry.RegistrySection.Vorgaben
-        Me.VorgabeCheckBox3.VorgabeTyp = Belletra.Basis.Vorgaben.VorgabeType.NormalVorgabe
+        Me.VorgabeCheckBox3.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Vorgaben
+        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.NormalVorgabe
         '
         'Label8
         '
@@ -335,8 +335,8 @@ Partial Class AdrVorgaben
         Me.CheckBox1.VorgabeDefaultValue = "0"
         Me.CheckBox1.VorgabeInfoText = Nothing
         Me.CheckBox1.VorgabeKey = "blnFrageAdresseKopieren"
-        Me.CheckBox1.VorgabeRegistrySection = Belletra.Basis.Registry.RegistrySection.Vorgaben
-        Me.CheckBox1.VorgabeTyp = Belletra.Basis.Vorgaben.VorgabeType.NormalVorgabe
+        Me.CheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Vorgaben
+        Me.CheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.NormalVorgabe
         '
         'Label5
         '
@@ -357,12 +357,12 @@ Partial Class AdrVorgaben
         Me.cmbAdressbaumansicht.Size = New System.Drawing.Size(176, 21)
         Me.cmbAdressbaumansicht.TabIndex = 32
         Me.cmbAdressbaumansicht.Visible = False
-        Me.cmbAdressbaumansicht.VorgabeComboBoxValue = Belletra.Basis.Vorgaben.VorgabeComboBoxValue.Short
+        Me.cmbAdressbaumansicht.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Short
         Me.cmbAdressbaumansicht.VorgabeDefaultValue = "0"
         Me.cmbAdressbaumansicht.VorgabeInfoText = "Auswahl welche Informationen im Baum angezeigt werden sollen."
         Me.cmbAdressbaumansicht.VorgabeKey = "Adr_Adressbaumansicht"
-        Me.cmbAdressbaumansicht.VorgabeRegistrySection = Belletra.Basis.Registry.RegistrySection.Programmeinstellungen
-        Me.cmbAdressbaumansicht.VorgabeTyp = Belletra.Basis.Vorgaben.VorgabeType.NormalVorgabe
+        Me.cmbAdressbaumansicht.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programmeinstellungen
+        Me.cmbAdressbaumansicht.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.NormalVorgabe
         '
         'AdrVorgaben
         '
@@ -372,9 +372,9 @@ Partial Class AdrVorgaben
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.GroupBox1)
         Me.Name = "AdrVorgaben"
-        Me.BelletraFormAutoBackColorEnabled = False
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormAutoBackColorEnabled = False
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.GroupBox2.ResumeLayout(False)
@@ -382,28 +382,28 @@ Partial Class AdrVorgaben
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents GroupBox1 As Belletra.Basis.Vorgaben.VorgabeRadGroup
+    Friend WithEvents GroupBox1 As Quatero.Basis.Vorgaben.VorgabeRadGroup
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents cmbVorgSuchFelder As Belletra.Basis.Vorgaben.VorgabeComboBox
+    Friend WithEvents cmbVorgSuchFelder As Quatero.Basis.Vorgaben.VorgabeComboBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label16 As System.Windows.Forms.Label
-    Friend WithEvents chkAdressenZählen As Belletra.Basis.Vorgaben.VorgabeCheckBox
+    Friend WithEvents chkAdressenZählen As Quatero.Basis.Vorgaben.VorgabeCheckBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents cmbAdressbaumeigenschaften As Belletra.Basis.Vorgaben.VorgabeComboBox
+    Friend WithEvents cmbAdressbaumeigenschaften As Quatero.Basis.Vorgaben.VorgabeComboBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents cmbAdressbaumansicht As Belletra.Basis.Vorgaben.VorgabeComboBox
+    Friend WithEvents cmbAdressbaumansicht As Quatero.Basis.Vorgaben.VorgabeComboBox
     Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents VorgabeCheckBox1 As Belletra.Basis.Vorgaben.VorgabeCheckBox
+    Friend WithEvents VorgabeCheckBox1 As Quatero.Basis.Vorgaben.VorgabeCheckBox
     Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents CheckBox1 As Belletra.Basis.Vorgaben.VorgabeCheckBox
+    Friend WithEvents CheckBox1 As Quatero.Basis.Vorgaben.VorgabeCheckBox
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents VorgabeCheckBox3 As Belletra.Basis.Vorgaben.VorgabeCheckBox
+    Friend WithEvents VorgabeCheckBox3 As Quatero.Basis.Vorgaben.VorgabeCheckBox
     Friend WithEvents Label10 As System.Windows.Forms.Label
-    Friend WithEvents cmbAdrBaumSortierung As Belletra.Basis.Vorgaben.VorgabeComboBox
+    Friend WithEvents cmbAdrBaumSortierung As Quatero.Basis.Vorgaben.VorgabeComboBox
     Friend WithEvents Label11 As System.Windows.Forms.Label
-    Friend WithEvents chkAdrBaumSuchergebnisse As Belletra.Basis.Vorgaben.VorgabeCheckBox
+    Friend WithEvents chkAdrBaumSuchergebnisse As Quatero.Basis.Vorgaben.VorgabeCheckBox
     Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents VorgabeCheckBox4 As Belletra.Basis.Vorgaben.VorgabeCheckBox
+    Friend WithEvents VorgabeCheckBox4 As Quatero.Basis.Vorgaben.VorgabeCheckBox
     Friend WithEvents Label14 As System.Windows.Forms.Label
-    Friend WithEvents VorgabeCheckBox6 As Belletra.Basis.Vorgaben.VorgabeCheckBox
+    Friend WithEvents VorgabeCheckBox6 As Quatero.Basis.Vorgaben.VorgabeCheckBox
 End Class

@@ -1,5 +1,5 @@
 Public Class AdrVorgaben
-    Inherits Belletra.Basis.Vorgaben.VorgabeForm
+    Inherits Quatero.Basis.Vorgaben.VorgabeForm
 
     ''' <summary>
     ''' Overrides the designer default of chkAdrBaumSuchergebnisse, because the constructor assigns
@@ -34,23 +34,23 @@ Public Class AdrVorgaben
         ' what gets stored, so renumbering changes the meaning of saved settings, and each
         ' designer default of 0 must stay in its list.
         Me.cmbVorgSuchFelder.DataSource =
-                BelleTra.Basis.Controls.ComboBoxWert.GetComboBoxDataTable("0;SuchName;1;Suchname und Name1;2;Suchname, Name1, Name2")
+                Quatero.Controls.ComboBoxWert.GetComboBoxDataTable("0;SuchName;1;Suchname und Name1;2;Suchname, Name1, Name2")
         Me.cmbVorgSuchFelder.DisplayMember = "Display"
         Me.cmbVorgSuchFelder.ValueMember = "Value"
 
 
         Me.cmbAdressbaumeigenschaften.DataSource =
-                BelleTra.Basis.Controls.ComboBoxWert.GetComboBoxDataTable("0;Alle Adresseigenschaften;1;Nur verwendete Eigenschaften")
+                Quatero.Controls.ComboBoxWert.GetComboBoxDataTable("0;Alle Adresseigenschaften;1;Nur verwendete Eigenschaften")
         Me.cmbAdressbaumeigenschaften.DisplayMember = "Display"
         Me.cmbAdressbaumeigenschaften.ValueMember = "Value"
 
         Me.cmbAdressbaumansicht.DataSource =
-                BelleTra.Basis.Controls.ComboBoxWert.GetComboBoxDataTable("0;Nur Adresseigenschaften;1;Kundendienstdaten;2;KIS Daten;3;Kundendienst und KIS Daten")
+                Quatero.Controls.ComboBoxWert.GetComboBoxDataTable("0;Nur Adresseigenschaften;1;Kundendienstdaten;2;KIS Daten;3;Kundendienst und KIS Daten")
         Me.cmbAdressbaumansicht.DisplayMember = "Display"
         Me.cmbAdressbaumansicht.ValueMember = "Value"
 
         Me.cmbAdrBaumSortierung.DataSource =
-                BelleTra.Basis.Controls.ComboBoxWert.GetComboBoxDataTable("0;Nummer;1;Suchname;2;Name1")
+                Quatero.Controls.ComboBoxWert.GetComboBoxDataTable("0;Nummer;1;Suchname;2;Name1")
         Me.cmbAdrBaumSortierung.DisplayMember = "Display"
         Me.cmbAdrBaumSortierung.ValueMember = "Value"
 

@@ -1,6 +1,6 @@
 Imports BelleTra.Adressen.Allgemein
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Registry
 
 ''' <summary>
 ''' Holds the last address view of one group: either a search term or a list of selected addresses.

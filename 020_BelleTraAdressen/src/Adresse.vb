@@ -3,15 +3,15 @@ Option Strict Off
 
 Imports BelleTra.Adressen.Allgemein
 Imports BelleTra.Adressen.Allgemein.AdrConnect
-Imports Belletra.Basis
-Imports Belletra.Basis.Controls
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis
+Imports Quatero.Controls
+Imports Quatero.Basis.Datentypen
 Imports Belletra.Basis.Variables
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.App
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.Registry
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.App
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.Registry
+Imports Quatero.Basis.Datenbank
 Imports BelleTra.Adressen.Allgemein.Controls
 Imports lorreZo
 Imports System.IO
@@ -115,10 +115,10 @@ Public Class Adresse
             Dim VorschauAnzeigen As Boolean = False
             ' Yes shows a preview, No prints directly, and any other answer leaves without
             ' printing.
-            Select Case BelletraMsgBox.Show("Soll der Kassenbeleg als Vorschau angezeigt werden?", BelletraMsgBoxStyle.YesNoCancel, "Vorschau anzeigen", "Kassenbeleg drucken", "Beleg nachdrucken")
-                Case BelletraMsgBoxResult.Yes
+            Select Case EvrovanMsgBox.Show("Soll der Kassenbeleg als Vorschau angezeigt werden?", EvrovanMsgBoxStyle.YesNoCancel, "Vorschau anzeigen", "Kassenbeleg drucken", "Beleg nachdrucken")
+                Case EvrovanMsgBoxResult.EvrovanYes
                     VorschauAnzeigen = True
-                Case BelletraMsgBoxResult.No
+                Case EvrovanMsgBoxResult.EvrovanNo
                     VorschauAnzeigen = False
                 Case Else
                     Exit Sub
@@ -151,10 +151,10 @@ Public Class Adresse
                         AccessApplication.Run("ActivateAccess")
                         AccessApplication.Run("KleinteileBearbeiten", VorgangNr)
                     Else
-                        BelletraMsgBox.Show("Kein Vorgang ausgewählt, Rechnung kann nicht geöffnet werden.")
+                        EvrovanMsgBox.Show("Kein Vorgang ausgewählt, Rechnung kann nicht geöffnet werden.")
                     End If
                 Catch ex As Exception
-                    BelletraMsgBox.Show("Fehler beim Öffnen der Rechnung.")
+                    EvrovanMsgBox.Show("Fehler beim Öffnen der Rechnung.")
                 End Try
 
             End If
@@ -168,7 +168,7 @@ Public Class Adresse
     ''' adds Feld. With quantities it adds Feld times each given quantity column. Example: Feld
     ''' 2.50, FeldMenge 3, FeldMenge2 1 gives 10.00.
     ''' </summary>
-    Public Shared Function GridSelektierteZeilenSummieren(ByVal grd As BelletraDataGridView, ByVal Feld As String, Optional ByVal FeldMenge As String = "", Optional ByVal FeldMenge2 As String = "", Optional ByVal FeldMenge3 As String = "") As String
+    Public Shared Function GridSelektierteZeilenSummieren(ByVal grd As EvrovanDataGridView, ByVal Feld As String, Optional ByVal FeldMenge As String = "", Optional ByVal FeldMenge2 As String = "", Optional ByVal FeldMenge3 As String = "") As String
 
         Try
             Dim nRetVal As String = 0
@@ -458,7 +458,7 @@ Public Class Adresse
 
             Return True
         Catch ex As Exception
-            BelletraErrorBox.Show("Adresse", "KopierenDokumente", ex.Message)
+            EvrovanErrorBox.Show("Adresse", "KopierenDokumente", ex.Message)
             Return False
         End Try
 
@@ -964,7 +964,7 @@ Public Class Adresse
                         End If
                     End If
                 Catch ex As Exception
-                    BelletraErrorBox.Show("Adresse", "NummerÄndern", ex.Message)
+                    EvrovanErrorBox.Show("Adresse", "NummerÄndern", ex.Message)
                 End Try
 
                 nAdrAlt.Nachlesen()
@@ -1069,7 +1069,7 @@ Public Class Adresse
                     End If
 
                 Catch ex As Exception
-                    BelletraErrorBox.Show("Adresse", "NummerÄndern", ex.Message)
+                    EvrovanErrorBox.Show("Adresse", "NummerÄndern", ex.Message)
                 End Try
 
             End If

@@ -1,4 +1,4 @@
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 Public Class ControlsBesetzen
 

@@ -1,4 +1,4 @@
-Imports BelleTra.Basis.Datenbank
+Imports Quatero.Basis.Datenbank
 
 ''' <summary>
 ''' Address detail forms implement this and carry the shown Adresse with its SqlConnectResult.

@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
 
 Public Class ObjectHandler
 

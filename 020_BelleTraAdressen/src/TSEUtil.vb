@@ -12,7 +12,7 @@ Public Class TSEUtil
         ' Add any initialization after the InitializeComponent() call.
         txtKundenNr.Text = CStr(AdrNr)
 
-        txtRegName.Text = Belletra.Basis.Datenbank.SQLConnect.DLookUp("Userdef1", "AdressenUserdef",
+        txtRegName.Text = Quatero.Basis.Datenbank.SQLConnect.DLookUp("Userdef1", "AdressenUserdef",
                                                               String.Format("AdrGruppe=1 AND AdrNummer = {0}", AdrNr))
     End Sub
 

@@ -7,7 +7,7 @@ Imports Quatero.Basis.Forms
 Imports Quatero.Basis.Registry
 Imports Quatero.Basis.WPF
 Imports Quatero.Kasse.Daten
-Imports BelleTra.Basis
+Imports Quatero.Basis
 Imports System.Windows.Threading
 Imports System.ComponentModel
 Imports System.Windows.Media.Animation
@@ -92,9 +92,9 @@ Partial Public Class KasseHauptWindow
 
             If (_ProgIn.RegistryFirma Is Nothing) Then
                 _ProgIn.RegistryFirma = "dordeRel-Buch"
-                Belletra.Basis.Registry.RegistryStr.RegistryFirma = "dordeRel-Buch"
+                Quatero.Basis.Registry.RegistryStr.RegistryFirma = "dordeRel-Buch"
             Else
-                Belletra.Basis.Registry.RegistryStr.RegistryFirma = _ProgIn.RegistryFirma
+                Quatero.Basis.Registry.RegistryStr.RegistryFirma = _ProgIn.RegistryFirma
             End If
 
             Quatero.Basis.App.Softwarehaus = 1

@@ -1,5 +1,5 @@
 Imports Quatero.Kasse.Daten
-Imports Belletra.Basis
+Imports Quatero.Basis
 Imports Belletra.Basis.Variables
 Imports Quatero.Basis
 Imports Quatero.Basis.Forms

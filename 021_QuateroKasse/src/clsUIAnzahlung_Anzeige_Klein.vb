@@ -2,7 +2,7 @@ Imports System.Windows
 Imports Quatero.Kasse.Daten
 Imports Quatero.Basis
 Imports Belletra.POS
-Imports Belletra.Basis
+Imports Quatero.Basis
 Imports Quatero.Basis.Datentypen
 Imports Quatero.Basis.WPF
 Imports Quatero.Basis.Forms

@@ -1,6 +1,6 @@
 Imports Quatero.Kasse.Daten
 Imports Quatero.Basis
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 Imports Quatero.Basis.Plugin
 Imports System.ComponentModel
 Imports Quatero.Kasse.Sonstige_Klassen

@@ -9,7 +9,7 @@ Imports Quatero.Basis.Datentypen
 Imports Quatero.Kasse.Daten.Vorgabewerte
 Imports Quatero.Kasse.Daten
 Imports Quatero.Basis.WPF
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 ''' <summary>
 ''' View model of the payment screen, bound to WPF. It keeps the amounts of the current payment row

@@ -3,11 +3,11 @@ Imports System.Windows.Input
 Imports Quatero.Kasse.Daten
 Imports Quatero.Basis
 Imports Quatero.Basis.Vorgaben
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
 Imports VB = Microsoft.VisualBasic
 Imports Belletra.Artikel.Allgemein
-Imports Belletra.Basis.Datenbank 'Tag benötigt
+Imports Quatero.Basis.Datenbank 'Tag benötigt
 
 ''' <summary>
 ''' hält die Klasse hinter dem Listen Kontrol

@@ -1,7 +1,7 @@
 Imports System.Windows.Controls
 Imports BelleTra.Artikel
 Imports Quatero.Kasse.Daten
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 
 Partial Public Class clsUiKasseMain
     Implements System.ComponentModel.INotifyPropertyChanged

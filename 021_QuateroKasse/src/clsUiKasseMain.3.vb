@@ -10,8 +10,8 @@ Imports Quatero.Basis.App
 Imports Quatero.Basis.WPF.Windows
 
 Imports Quatero.Basis
-Imports BelleTra.Basis
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
 Imports Belletra.Basis.Variables
 Imports Belletra.POS.FiskalyConnector.Datenklassen
 

@@ -10,7 +10,7 @@ Imports Quatero.Basis.Vorgaben
 Imports BelleTra.Artikel
 Imports AdreA = BelleTra.Adressen.Allgemein
 
-Imports Belletra.Basis
+Imports Quatero.Basis
 Imports Belletra.Basis.Variables
 Imports System.Windows.Threading
 Imports Quatero.Basis.WPF
@@ -226,7 +226,7 @@ Partial Public Class clsUiKasseMain
 			' Any exception ends the loop silently, so later windows can stay open.
 			For Each w As Windows.Window In wc
 				If w IsNot Nothing Then
-					If Not Belletra.Basis.Datentypen.UtilString.IsStringLeer(w.Title) AndAlso w.Name <> "KasseMain" Then
+					If Not Quatero.Basis.Datentypen.UtilString.IsStringLeer(w.Title) AndAlso w.Name <> "KasseMain" Then
 						w.Close()
 					End If
 				End If
@@ -353,7 +353,7 @@ Partial Public Class clsUiKasseMain
 						If GlobalVar.Fiskaly_TssVersion = GlobaleVariablen.TssVersionType.V01_2020_09_30 Then
 							' Without a TSS ID nothing has to be deactivated, so only the stored
 							' version is switched.
-							If Belletra.Basis.Datentypen.UtilString.IsStringLeer(GlobalVar.Fiskaly_TssID) = False Then
+							If Quatero.Basis.Datentypen.UtilString.IsStringLeer(GlobalVar.Fiskaly_TssID) = False Then
 								EvrovanWpfMsgBox.Show("clsUiKasseMain", "KassenSichV Update", "Die KassenSichV Version wird wegen gesetzlicher Änderungen nun von Version 1 auf Version 2 aktualisiert." & vbCrLf &
 									"Dabei wird die alte TSE deaktiviert und eine neue angelegt." & vbCrLf & vbCrLf &
 									"Alle Daten von V1 bleiben erhalten!", "KassenSichV Update", "OK")
@@ -413,7 +413,7 @@ Partial Public Class clsUiKasseMain
 	Public Function IsAbschlussBuchungVorhanden(VonDatum As Date, BisDatum As Date) As Boolean
 		Dim Vorgänge As New Daten.clsDaten_Vorgänge
 		Vorgänge.KassenNr = KassenNr
-		Return Not Belletra.Basis.Datentypen.UtilInt.NumLeer(Vorgänge.IsAbschlussBuchungVorhanden_GetBelegNr(VonDatum, BisDatum))
+		Return Not Quatero.Basis.Datentypen.UtilInt.NumLeer(Vorgänge.IsAbschlussBuchungVorhanden_GetBelegNr(VonDatum, BisDatum))
 	End Function
 	Public Function DisplayAnzeigen(Zeile As String) As Boolean
 
@@ -431,9 +431,9 @@ Partial Public Class clsUiKasseMain
 			Dim tmp As String
 
 			' The text is wrapped at 20 characters, and each of the two display rows is cut to 20.
-			tmp = Belletra.Basis.Datentypen.UtilString.FlattenString(Zeile, 20, vbNewLine, ",.;:-?!")
-			Dim Zeile_1 As String = Belletra.Basis.Datentypen.UtilString.CutBeforeChar(tmp, vbNewLine, "l")
-			Dim Zeile_2 As String = Belletra.Basis.Datentypen.UtilString.CutBeforeChar(tmp, vbNewLine, "l")
+			tmp = Quatero.Basis.Datentypen.UtilString.FlattenString(Zeile, 20, vbNewLine, ",.;:-?!")
+			Dim Zeile_1 As String = Quatero.Basis.Datentypen.UtilString.CutBeforeChar(tmp, vbNewLine, "l")
+			Dim Zeile_2 As String = Quatero.Basis.Datentypen.UtilString.CutBeforeChar(tmp, vbNewLine, "l")
 
 			DiverseFunktionen.Display_Schreiben(UtilString.Left(Zeile_1, 20), False)
 			DiverseFunktionen.Display_Schreiben(vbNewLine, False)

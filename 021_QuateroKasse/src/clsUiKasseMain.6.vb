@@ -2,7 +2,7 @@ Imports Quatero.Kasse.Daten
 Imports Quatero.Basis.WPF
 Imports BelleTra.Adressen.Allgemein
 Imports System.Windows
-Imports BelleTra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 
 
 Partial Public Class clsUiKasseMain

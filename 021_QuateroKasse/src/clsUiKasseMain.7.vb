@@ -4,8 +4,8 @@ Imports BelleTra.Artikel
 Imports Quatero.Basis.Datenbank
 Imports Quatero.Basis
 Imports Quatero.Basis.Forms
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
 Imports Quatero.Basis.WPF
 Imports System.Windows.Input
 Imports System.ComponentModel
@@ -731,7 +731,7 @@ Partial Public Class clsUiKasseMain
             ' Adresse beim Gutschein (falls vorhanden) zuordnen
             AdresseGutscheinZuOrdnen()
             ' This is only a notice, and the balance is not applied here.
-            If Not (BelleTra.Basis.Datentypen.UtilDouble.NumLeer(Adresse.AktuellesGuthaben)) Then
+            If Not (Quatero.Basis.Datentypen.UtilDouble.NumLeer(Adresse.AktuellesGuthaben)) Then
                 EvrovanWpfMsgBox.Show(Nothing, Nothing, "Der Kunde hat auf seinem Kundenkonto noch ein Guthaben von: " & Adresse.AktuellesGuthaben.ToString & " €. Dieses kann nur per Rechnung verrechnet werden", "Guthaben vorhanden", "OK")
             End If
         Else

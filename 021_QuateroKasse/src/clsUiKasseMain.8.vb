@@ -18,7 +18,7 @@ Imports Quatero.Kasse.Daten
 Imports Quatero.Basis.Datentypen
 Imports Quatero.Basis.Datenbank
 Imports Quatero.Kasse.Daten.clsDaten_Belege
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 
 #Region "F-Tasten-Funktionen"
 

@@ -3,7 +3,7 @@ Imports System.Runtime.InteropServices
 Imports System.ComponentModel
 Imports System.Windows
 Imports System.Windows.Input
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 Imports Quatero.Basis.WPF
 Imports Quatero.Kasse.Daten
 Imports Quatero.Basis

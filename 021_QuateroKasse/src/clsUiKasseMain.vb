@@ -9,7 +9,7 @@ Imports System.Windows
 Imports System.Windows.Controls
 Imports Quatero.Basis.Datenbank
 Imports Quatero.Basis.TextDatei
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 
 
 

@@ -7,7 +7,7 @@ Imports System.Windows
 Imports lorreZo
 Imports Quatero.Basis.Forms
 Imports Quatero.Basis
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 Partial Public Class clsUiKasseMain
     Implements INotifyPropertyChanged
 
@@ -340,10 +340,10 @@ Partial Public Class clsUiKasseMain
     ''' </summary>
     Private Function checkBelegNachAbschlussOK() As Boolean
 
-        Dim meldungAbschuß As Integer = Belletra.Basis.Datenbank.SQLConnect.DCount("BelegNr", "Kassenbelege", String.Format("AbschlussGebucht<>0 AND KassenNr={0} AND Datum>='{1}' and Datum<='{2}'", KassenNr, Datentypen.UtilDate.DateToSQLFormat(New Date(Now.Year, Now.Month, Now.Day, 0, 0, 0)), Datentypen.UtilDate.DateToSQLFormat(New Date(Now.Year, Now.Month, Now.Day, 23, 59, 59))))
+        Dim meldungAbschuß As Integer = Quatero.Basis.Datenbank.SQLConnect.DCount("BelegNr", "Kassenbelege", String.Format("AbschlussGebucht<>0 AND KassenNr={0} AND Datum>='{1}' and Datum<='{2}'", KassenNr, Datentypen.UtilDate.DateToSQLFormat(New Date(Now.Year, Now.Month, Now.Day, 0, 0, 0)), Datentypen.UtilDate.DateToSQLFormat(New Date(Now.Year, Now.Month, Now.Day, 23, 59, 59))))
         If meldungAbschuß = 0 Then Return True
 
-        Dim meldungOffen As Integer = Belletra.Basis.Datenbank.SQLConnect.DCount("BelegNr", "Kassenbelege", String.Format("AbschlussGebucht=0 AND KassenNr={0} AND Datum>='{1}' and Datum<='{2}'", KassenNr, Datentypen.UtilDate.DateToSQLFormat(New Date(Now.Year, Now.Month, Now.Day, 0, 0, 0)), Datentypen.UtilDate.DateToSQLFormat(New Date(Now.Year, Now.Month, Now.Day, 23, 59, 59))))
+        Dim meldungOffen As Integer = Quatero.Basis.Datenbank.SQLConnect.DCount("BelegNr", "Kassenbelege", String.Format("AbschlussGebucht=0 AND KassenNr={0} AND Datum>='{1}' and Datum<='{2}'", KassenNr, Datentypen.UtilDate.DateToSQLFormat(New Date(Now.Year, Now.Month, Now.Day, 0, 0, 0)), Datentypen.UtilDate.DateToSQLFormat(New Date(Now.Year, Now.Month, Now.Day, 23, 59, 59))))
         ' The question is asked only when every receipt today is already closed. If an unclosed
         ' receipt exists, no question is asked. The No button has focus, so Enter does not start a
         ' receipt by accident.

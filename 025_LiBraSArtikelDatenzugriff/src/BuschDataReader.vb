@@ -4,7 +4,7 @@ Imports LiBraSArtikelImport
 Imports LiBraS.Artikel.Interfaces
 Imports BelleTra.Basis.Variables
 Imports Quatero.Basis.Datenbank
-Imports BelleTra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 
 Public Class clsBuschDataReader
     Inherits clsBaseArtikelStammdatenImport

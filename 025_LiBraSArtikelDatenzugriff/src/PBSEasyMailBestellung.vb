@@ -1,6 +1,6 @@
 Option Compare Text
 Imports Quatero.Basis.Datenbank
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 Imports Belletra.Basis.Variables
 
 Public Class PBSEasyMailBestellung

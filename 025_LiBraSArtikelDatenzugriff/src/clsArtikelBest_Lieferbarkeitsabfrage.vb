@@ -1,6 +1,6 @@
 Option Compare Text
 
-Imports Belletra.Basis
+Imports Quatero.Basis
 Imports Belletra.Basis.Variables
 Imports LiBraS.Artikel.Datenzugriff.tblArtikel_LieferantBestellungen_DetailsTableAdapters
 Imports LiBraS.Artikel.Datenzugriff.tblArtikel_LieferantBestellungen_Details

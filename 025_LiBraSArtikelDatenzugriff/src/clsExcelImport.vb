@@ -426,7 +426,7 @@ Public Class clsExcelImport
         Using DAInsert As New TMPArtikel_Bestellung_SchnellerfassungTableAdapter
             ' Numbering continues after the highest LfdNr already staged for this ProgID; with a
             ' stored maximum of 40 the first new line gets 41.
-            u = Belletra.Basis.Datentypen.UtilInt.NZ(DAInsert.MaxLfdNr(Belletra.Basis.Variables.GlobalVar.ProgID))
+            u = Quatero.Basis.Datentypen.UtilInt.NZ(DAInsert.MaxLfdNr(Belletra.Basis.Variables.GlobalVar.ProgID))
         End Using
 
         ' intCol now counts sheet rows: data starts under the header in row 2 and ends at the

@@ -37,14 +37,14 @@ Public Class clsKNVWebBestQuelle
             ' Here an empty string counts as not loaded, so an empty setting is read again on
             ' every access.
             If strVersandtypFilter = "" Then
-                strVersandtypFilter = Belletra.Basis.Datentypen.UtilString.NZ(Belletra.Basis.Vorgaben.VorgabeStr.GetVorgabewert("WebShop_KNV_VersandtypFilter", ""), "")
+                strVersandtypFilter = Quatero.Basis.Datentypen.UtilString.NZ(Quatero.Basis.Vorgaben.VorgabeStr.GetVorgabewert("WebShop_KNV_VersandtypFilter", ""), "")
             End If
             Return strVersandtypFilter
         End Get
         Set(ByVal Value As String)
             strVersandtypFilter = Value
             PropertyChanged("VersandTypFilter")
-            Belletra.Basis.Vorgaben.VorgabeStr.SaveVorgabewert("WebShop_KNV_VersandtypFilter", Value)
+            Quatero.Basis.Vorgaben.VorgabeStr.SaveVorgabewert("WebShop_KNV_VersandtypFilter", Value)
         End Set
     End Property
 
@@ -85,7 +85,7 @@ Public Class clsKNVWebBestQuelle
         Get
             If strDownloadVerzeichnis = "xxx" Then
                 ' Registry value names carry QuelleID, e.g. WebShopDownloadPfad2 for this source.
-                strDownloadVerzeichnis = GetSetting(Belletra.Basis.Registry.RegistryStr.RegistryFirma, "Artikel", "WebShopDownloadPfad" & QuelleID, "")
+                strDownloadVerzeichnis = GetSetting(Quatero.Basis.Registry.RegistryStr.RegistryFirma, "Artikel", "WebShopDownloadPfad" & QuelleID, "")
             End If
             Return strDownloadVerzeichnis
         End Get
@@ -97,7 +97,7 @@ Public Class clsKNVWebBestQuelle
             Else
                 strDownloadVerzeichnis = Value
             End If
-            SaveSetting(Belletra.Basis.Registry.RegistryStr.RegistryFirma, "Artikel", "WebShopDownloadPfad" & QuelleID, strDownloadVerzeichnis)
+            SaveSetting(Quatero.Basis.Registry.RegistryStr.RegistryFirma, "Artikel", "WebShopDownloadPfad" & QuelleID, strDownloadVerzeichnis)
             PropertyChanged("DownloadVerzeichnis")
         End Set
     End Property
@@ -107,7 +107,7 @@ Public Class clsKNVWebBestQuelle
             If strBackupVerzeichnis = "xxx" Then
                 ' Goes through the setter, so the first read appends the backslash, writes the
                 ' value back to the registry and raises PropertyChanged.
-                BackupVerzeichnis = GetSetting(Belletra.Basis.Registry.RegistryStr.RegistryFirma, "Artikel", "WebShopBackupPfad" & QuelleID, "")
+                BackupVerzeichnis = GetSetting(Quatero.Basis.Registry.RegistryStr.RegistryFirma, "Artikel", "WebShopBackupPfad" & QuelleID, "")
             End If
             Return strBackupVerzeichnis
         End Get
@@ -117,7 +117,7 @@ Public Class clsKNVWebBestQuelle
             Else
                 strBackupVerzeichnis = Value
             End If
-            SaveSetting(Belletra.Basis.Registry.RegistryStr.RegistryFirma, "Artikel", "WebShopBackupPfad" & QuelleID, strBackupVerzeichnis)
+            SaveSetting(Quatero.Basis.Registry.RegistryStr.RegistryFirma, "Artikel", "WebShopBackupPfad" & QuelleID, strBackupVerzeichnis)
             PropertyChanged("BackupVerzeichnis")
         End Set
     End Property
@@ -125,14 +125,14 @@ Public Class clsKNVWebBestQuelle
     Public Property FilterVerkehrsnummern As String
         Get
             If strFilterVerkehrsnummern = "xxx" Then
-                strFilterVerkehrsnummern = GetSetting(Belletra.Basis.Registry.RegistryStr.RegistryFirma, "Artikel", "WebShopFilterVN" & QuelleID, "")
+                strFilterVerkehrsnummern = GetSetting(Quatero.Basis.Registry.RegistryStr.RegistryFirma, "Artikel", "WebShopFilterVN" & QuelleID, "")
             End If
             Return strFilterVerkehrsnummern
         End Get
         Set(ByVal Value As String)
 
             strFilterVerkehrsnummern = Value
-            SaveSetting(Belletra.Basis.Registry.RegistryStr.RegistryFirma, "Artikel", "WebShopFilterVN" & QuelleID, Value)
+            SaveSetting(Quatero.Basis.Registry.RegistryStr.RegistryFirma, "Artikel", "WebShopFilterVN" & QuelleID, Value)
             PropertyChanged("FilterVerkehrsnummern")
 
         End Set
@@ -237,7 +237,7 @@ Public Class clsKNVWebBestQuelle
 
                         ' A matching shipping type excludes the line, even if it passed the prefix
                         ' filter.
-                        If Not Belletra.Basis.Datentypen.UtilString.IsStringLeer(VersandTypFilter) Then
+                        If Not Quatero.Basis.Datentypen.UtilString.IsStringLeer(VersandTypFilter) Then
                             If strLineSplit(colFeldnamen("shippingtype")) = VersandTypFilter Then
                                 lboolImport = False
                             End If
@@ -393,8 +393,8 @@ Public Class clsKNVWebBestQuelle
                             objWebPosition.Zahlart = Left(strTemp, 20)
 
                             ' A line with neither EAN nor order number adds no position.
-                            If Belletra.Basis.Datentypen.UtilString.NZ(objWebPosition.EAN, "") = "" AndAlso _
-                                Belletra.Basis.Datentypen.UtilString.NZ(objWebPosition.BestellNummer, "") = "" Then
+                            If Quatero.Basis.Datentypen.UtilString.NZ(objWebPosition.EAN, "") = "" AndAlso _
+                                Quatero.Basis.Datentypen.UtilString.NZ(objWebPosition.BestellNummer, "") = "" Then
                             Else
                                 objWebVorgang.Positionen.Add(objWebPosition)
                             End If

@@ -4,8 +4,8 @@ Option Explicit On
 
 Imports BelleTra.Artikel
 Imports System.IO
-Imports BelleTra.Basis
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
 Imports Belletra.Basis.Variables
 Imports LiBraS.Artikel.Interfaces
 

@@ -1,11 +1,11 @@
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 ''' <summary>
 ''' Each window has its own contract; the same operation name in another interface is a different
 ''' action.
 ''' </summary>
 <System.ServiceModel.ServiceContract>
 Public Interface IStatistikService
-  Inherits BelletraWCFCommunication.BaseServiceContract
+  Inherits EvrovanWCFCommunication.BaseServiceContract
 
   ''' <summary>
   ''' Not IsOneWay: the caller waits for the reply although nothing is returned.
@@ -18,7 +18,7 @@ End Interface
 
 <System.ServiceModel.ServiceContract>
 Public Interface IStatistikService_AlterDerLagerWare
-  Inherits BelletraWCFCommunication.BaseServiceContract
+  Inherits EvrovanWCFCommunication.BaseServiceContract
 
   <System.ServiceModel.OperationContractAttribute()>
   Sub OpenMainWindow()
@@ -27,7 +27,7 @@ End Interface
 
 <System.ServiceModel.ServiceContract>
 Public Interface IStatistikService_LieferantenUmsatz
-  Inherits BelletraWCFCommunication.BaseServiceContract
+  Inherits EvrovanWCFCommunication.BaseServiceContract
 
   <System.ServiceModel.OperationContractAttribute()>
   Sub OpenMainWindow()
@@ -37,7 +37,7 @@ End Interface
 
 <System.ServiceModel.ServiceContract>
 Public Interface IStatistikService_Handel
-  Inherits BelletraWCFCommunication.BaseServiceContract
+  Inherits EvrovanWCFCommunication.BaseServiceContract
 
   <System.ServiceModel.OperationContractAttribute()>
   Sub OpenHandelsSpanneMain()
@@ -47,7 +47,7 @@ End Interface
 
 <System.ServiceModel.ServiceContract>
 Public Interface IStatistikService_Auswertungen
-  Inherits BelletraWCFCommunication.BaseServiceContract
+  Inherits EvrovanWCFCommunication.BaseServiceContract
 
   <System.ServiceModel.OperationContractAttribute()>
   Sub OpenStatistikMain()

@@ -1,10 +1,10 @@
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Datentypen
 
 Public Class Vorgaben
 
   Public Shared Function GetProgId() As String
-    Dim _gl = New Basis.Globals
+    Dim _gl = New Quatero.Basis.Globals
     Dim sProgId As String = _gl.ProgID
     If UtilString.IsStringLeer(sProgId) Then MsgBox("ProgID ist leer")
 
@@ -16,8 +16,8 @@ Public Class Vorgaben
   ''' <summary>
   ''' Read once on first use of the class; later changes to the setting are not seen.
   ''' </summary>
-  Shared Property Artikel_MwstSatz_Voll As Double = UtilDouble.NZ(Basis.Vorgaben.VorgabeDouble.GetVorgabewert("Mwst_voll"), "19")
-  Shared Property Artikel_MwstSatz_Halb As Double = UtilDouble.NZ(Basis.Vorgaben.VorgabeDouble.GetVorgabewert("Mwst_halb"), "7")
+  Shared Property Artikel_MwstSatz_Voll As Double = UtilDouble.NZ(Quatero.Basis.Vorgaben.VorgabeDouble.GetVorgabewert("Mwst_voll"), "19")
+  Shared Property Artikel_MwstSatz_Halb As Double = UtilDouble.NZ(Quatero.Basis.Vorgaben.VorgabeDouble.GetVorgabewert("Mwst_halb"), "7")
 
   Public Shared Function GetMwstFaktor(Art As String, Optional MwStFaktorFürVKBerechnung As Boolean = False, Optional MwStFaktorFürAnzeige As Boolean = False) As Double
     Dim MwstFaktor As Double

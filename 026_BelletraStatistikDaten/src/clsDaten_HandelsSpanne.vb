@@ -1,7 +1,7 @@
 Imports System.Collections.ObjectModel
 Imports System.Collections.Specialized
 Imports System.ComponentModel
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 
 ''' <summary>
 ''' Wraps one result row for binding. Each property reads its column from the DataRow on every get,

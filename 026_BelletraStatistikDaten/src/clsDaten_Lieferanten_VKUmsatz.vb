@@ -1,7 +1,7 @@
 Imports System.Collections.ObjectModel
 Imports System.Collections.Specialized
 Imports System.ComponentModel
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 
 ''' <summary>
 ''' Binding wrapper for one supplier row. Each property reads its column from the shared DataRow on

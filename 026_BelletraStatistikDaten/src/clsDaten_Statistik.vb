@@ -1,5 +1,5 @@
 Imports System.ComponentModel
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 
 ''' <summary>
 ''' Wraps one DataRow held by reference, so values follow later edits to that row. The amount

@@ -1,8 +1,8 @@
 Imports Vorgaben
 Imports System.Data.SqlClient
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports System.Collections.ObjectModel
-Imports Belletra.Basis
+Imports Quatero.Basis
 Imports System.Collections.Specialized
 
 Public Class clsDaten_Statistik_Woche
@@ -188,10 +188,10 @@ Public Class Storeds
     ''' being reported through the result.
     ''' </summary>
     Public Function StatistikReorg() As Boolean
-        Dim Warten As BelletraWarteFenster = New BelletraWarteFenster
+        Dim Warten As EvrovanWarteFenster = New EvrovanWarteFenster
         ' The waiting window is started asynchronously because ExecuteNonQuery below blocks this
         ' thread until the rebuild finishes.
-        Warten.StartAsync(BelletraWarteFensterAnimationen.Laufschrift, "Umsätze werden ermittelt ...")
+        Warten.StartAsync(EvrovanWarteFensterAnimationen.Laufschrift, "Umsätze werden ermittelt ...")
         Dim SQLCommand As SqlCommand
         SQLCommand = New SqlCommand
         ' 2400 * 90 = 216000 seconds, which is 60 hours, to allow a rebuild of the whole history.

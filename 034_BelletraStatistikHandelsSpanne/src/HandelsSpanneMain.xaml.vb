@@ -2,32 +2,32 @@ Option Explicit On
 
 Imports System.ComponentModel
 Imports System.Windows
-Imports Belletra.Basis.WPF
-Imports Belletra.Basis.WPF.BelletraWCFCommunication
+Imports Quatero.Basis.WPF
+Imports Quatero.Basis.WPF.EvrovanWCFCommunication
 Imports Belletra.Statistik.Daten
 
-Public Class HandelsSpanneMain : Inherits BelletraWindow
+Public Class HandelsSpanneMain : Inherits EvrovanWindow
 
     Public Shared CurrentStatistikMainWindow As HandelsSpanneMain
 
     Private _WindowSaveName As String = "WPFBelleTra_Statistik_HandelsSpanne"
     Private _CommandLineArgs() As String = Environment.GetCommandLineArgs()
-    Private _ProgIn As New Belletra.Basis.ProgInit(_CommandLineArgs)
+    Private _ProgIn As New Quatero.Basis.ProgInit(_CommandLineArgs)
 
     Private _Server As Server(Of IStatistikService_Handel)
 
     Public Sub New()
-        If Belletra.Basis.Datentypen.UtilString.IsStringLeer(_ProgIn.RegistryFirma) Then
+        If Quatero.Basis.Datentypen.UtilString.IsStringLeer(_ProgIn.RegistryFirma) Then
             _ProgIn.RegistryFirma = "dordeRel-Buch"
-            Belletra.Basis.Registry.RegistryStr.RegistryFirma = "dordeRel-Buch"
-            Belletra.Basis.App.Softwarehaus = Belletra.Basis.Softwarehaeuser.Belletra
+            Quatero.Basis.Registry.RegistryStr.RegistryFirma = "dordeRel-Buch"
+            Quatero.Basis.App.Softwarehaus = Belletra.Basis.Softwarehaeuser.Belletra
         Else
-            Belletra.Basis.Registry.RegistryStr.RegistryFirma = _ProgIn.RegistryFirma
-            Belletra.Basis.App.Softwarehaus = Belletra.Basis.Softwarehaeuser.Belletra
+            Quatero.Basis.Registry.RegistryStr.RegistryFirma = _ProgIn.RegistryFirma
+            Quatero.Basis.App.Softwarehaus = Belletra.Basis.Softwarehaeuser.Belletra
         End If
         Call System.Windows.Forms.Application.EnableVisualStyles()
         Call _ProgIn.Init()
-        Belletra.Basis.App.ProgPfad.LokalerPfad = System.IO.Path.GetDirectoryName(Belletra.Basis.Registry.RegistryStr.GetSetting(Basis.Registry.RegistrySection.ProgrammMDE, "ProgrammMDE"))
+        Quatero.Basis.App.ProgPfad.LokalerPfad = System.IO.Path.GetDirectoryName(Quatero.Basis.Registry.RegistryStr.GetSetting(Quatero.Basis.Registry.RegistrySection.ProgrammMDE, "ProgrammMDE"))
         InitializeComponent()
         ' A DataContext set during InitializeComponent is kept; only otherwise is the view model
         ' created for this window.

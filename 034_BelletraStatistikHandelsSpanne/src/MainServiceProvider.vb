@@ -1,7 +1,7 @@
 Option Strict On
 Option Explicit On
-Imports Belletra.Basis.WPF
-Imports Belletra.Basis.WPF.BelletraWCFCommunication
+Imports Quatero.Basis.WPF
+Imports Quatero.Basis.WPF.EvrovanWCFCommunication
 Imports Belletra.Statistik.Daten
 
 Public Class MainServiceProvider : Inherits BaseServiceType : Implements IStatistikService_Handel

@@ -1,5 +1,5 @@
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datenbank
 Imports BelleTra.ArtikelELS.Funktionen
 
 Public Class Daten
@@ -30,7 +30,7 @@ Public Class Daten
     ''' Only warns on an empty ProgID and still returns it, so callers go on with the empty value.
     ''' </summary>
     Public Shared Function GetProgId() As String
-        Dim Vglo As New Belletra.Basis.Globals
+        Dim Vglo As New Quatero.Basis.Globals
         Dim strProgId As String = Vglo.ProgID
         If IsStringLeer(strProgId) Then
             MsgBox("ProgID ist leer")

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ELSFinder
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -20,55 +20,55 @@ Partial Class ELSFinder
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim DataGridViewDefaultColumn1 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn2 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn3 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn4 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn5 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn6 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn7 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn8 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn9 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn10 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn11 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn12 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn13 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn14 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn15 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn16 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn17 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn18 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn19 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn20 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn21 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn22 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn23 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn24 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim DataGridViewDefaultColumn25 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn1 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn2 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn3 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn4 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn5 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn6 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn7 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn8 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn9 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn10 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn11 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn12 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn13 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn14 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn15 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn16 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn17 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn18 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn19 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn20 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn21 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn22 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn23 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn24 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim DataGridViewDefaultColumn25 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ELSFinder))
-        Me.spcMain = New Belletra.Controls.BelletraSplitContainer()
-        Me.spcClient = New Belletra.Controls.BelletraSplitContainer()
+        Me.spcMain = New Quatero.Controls.EvrovanSplitContainer()
+        Me.spcClient = New Quatero.Controls.EvrovanSplitContainer()
         Me.chkAlleLieferanten = New System.Windows.Forms.CheckBox()
-        Me.bNavLieferanten = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavLieferanten = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.grdLieferanten = New Belletra.Basis.Controls.BelletraDataGridView()
-        Me.BelletraLabel1 = New Belletra.Basis.Controls.BelletraLabel()
+        Me.grdLieferanten = New Quatero.Controls.EvrovanDataGridView()
+        Me.BelletraLabel1 = New Quatero.Controls.EvrovanLabel()
         Me.chkAlleLieferscheine = New System.Windows.Forms.CheckBox()
-        Me.bNavLieferscheine = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavLieferscheine = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.ToolStripLabel3 = New System.Windows.Forms.ToolStripLabel()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.grdLieferscheine = New Belletra.Basis.Controls.BelletraDataGridView()
-        Me.BelletraLabel2 = New Belletra.Basis.Controls.BelletraLabel()
+        Me.grdLieferscheine = New Quatero.Controls.EvrovanDataGridView()
+        Me.BelletraLabel2 = New Quatero.Controls.EvrovanLabel()
         Me.chkAllePositionen = New System.Windows.Forms.CheckBox()
-        Me.bnavPositionen = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bnavPositionen = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.ToolStripLabel4 = New System.Windows.Forms.ToolStripLabel()
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
         Me.lbl_VerarbeitenSumme = New System.Windows.Forms.ToolStripLabel()
         Me.ToolStripLabel7 = New System.Windows.Forms.ToolStripLabel()
-        Me.grdPositionen = New Belletra.Basis.Controls.BelletraDataGridView()
-        Me.lbl_PosBeschreibung = New Belletra.Basis.Controls.BelletraLabel()
-        Me.Menue = New Belletra.Controls.BelletraToolStrip()
+        Me.grdPositionen = New Quatero.Controls.EvrovanDataGridView()
+        Me.lbl_PosBeschreibung = New Quatero.Controls.EvrovanLabel()
+        Me.Menue = New Quatero.Controls.EvrovanToolStrip()
         Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
         Me.btnELSAbholen = New System.Windows.Forms.ToolStripButton()
         Me.btnELSVerarbeiten = New System.Windows.Forms.ToolStripButton()
@@ -87,7 +87,7 @@ Partial Class ELSFinder
         Me.cbxErgebnisFilter = New System.Windows.Forms.ToolStripComboBox()
         Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
-        Me.tbxStatusZeile = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.tbxStatusZeile = New Quatero.Controls.EvrovanTextBox()
         CType(Me.spcMain, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.spcMain.Panel1.SuspendLayout()
         Me.spcMain.Panel2.SuspendLayout()
@@ -129,11 +129,11 @@ Partial Class ELSFinder
         Me.spcMain.Size = New System.Drawing.Size(1239, 473)
         Me.spcMain.SplitterDistance = 579
         Me.spcMain.TabIndex = 0
-        Me.spcMain.BelletraSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
-        Me.spcMain.BelletraSCPanel2MinSize = 25
-        Me.spcMain.BelletraSCSplitterRegistryKey = "ELSFinderMainSplitter"
-        Me.spcMain.BelletraSCSplitterSaveOption = Belletra.Controls.BelletraSplitContainerSaveOption.BenutzerBezogen
-        Me.spcMain.BelletraSplitterLineEnabled = True
+        Me.spcMain.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
+        Me.spcMain.EvrovanSCPanel2MinSize = 25
+        Me.spcMain.EvrovanSCSplitterRegistryKey = "ELSFinderMainSplitter"
+        Me.spcMain.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.BenutzerBezogen
+        Me.spcMain.EvrovanSplitterLineEnabled = True
         '
         'spcClient
         '
@@ -157,11 +157,11 @@ Partial Class ELSFinder
         Me.spcClient.Size = New System.Drawing.Size(579, 473)
         Me.spcClient.SplitterDistance = 255
         Me.spcClient.TabIndex = 0
-        Me.spcClient.BelletraSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
-        Me.spcClient.BelletraSCPanel2MinSize = 25
-        Me.spcClient.BelletraSCSplitterRegistryKey = "ElsFinderClientSplitter"
-        Me.spcClient.BelletraSCSplitterSaveOption = Belletra.Controls.BelletraSplitContainerSaveOption.BenutzerBezogen
-        Me.spcClient.BelletraSplitterLineEnabled = True
+        Me.spcClient.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
+        Me.spcClient.EvrovanSCPanel2MinSize = 25
+        Me.spcClient.EvrovanSCSplitterRegistryKey = "ElsFinderClientSplitter"
+        Me.spcClient.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.BenutzerBezogen
+        Me.spcClient.EvrovanSplitterLineEnabled = True
         '
         'chkAlleLieferanten
         '
@@ -227,7 +227,7 @@ Partial Class ELSFinder
         Me.grdLieferanten.ShowCellToolTips = False
         Me.grdLieferanten.Size = New System.Drawing.Size(240, 400)
         Me.grdLieferanten.TabIndex = 1
-        Me.grdLieferanten.BelletraDGVColsNotInvisible = Nothing
+        Me.grdLieferanten.EvrovanDGVColsNotInvisible = Nothing
         DataGridViewDefaultColumn1.DisplayIndex = 0
         DataGridViewDefaultColumn1.Name = "Verarbeiten"
         DataGridViewDefaultColumn1.Width = 60
@@ -239,14 +239,14 @@ Partial Class ELSFinder
         DataGridViewDefaultColumn4.DisplayIndex = 0
         DataGridViewDefaultColumn4.Name = "Positionen"
         DataGridViewDefaultColumn4.Width = 50
-        Me.grdLieferanten.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn1)
-        Me.grdLieferanten.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn2)
-        Me.grdLieferanten.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn3)
-        Me.grdLieferanten.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn4)
-        Me.grdLieferanten.BelletraDGVEditColumns = Nothing
-        Me.grdLieferanten.BelletraDGVRegistryKey = "Frm_ElsFinder_Lieferant"
-        Me.grdLieferanten.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.NichtSpeichern
-        Me.grdLieferanten.BelletraDGVStyle = True
+        Me.grdLieferanten.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn1)
+        Me.grdLieferanten.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn2)
+        Me.grdLieferanten.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn3)
+        Me.grdLieferanten.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn4)
+        Me.grdLieferanten.EvrovanDGVEditColumns = Nothing
+        Me.grdLieferanten.EvrovanDGVRegistryKey = "Frm_ElsFinder_Lieferant"
+        Me.grdLieferanten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
+        Me.grdLieferanten.EvrovanDGVStyle = True
         '
         'BelletraLabel1
         '
@@ -258,7 +258,7 @@ Partial Class ELSFinder
         Me.BelletraLabel1.Size = New System.Drawing.Size(90, 20)
         Me.BelletraLabel1.TabIndex = 0
         Me.BelletraLabel1.Text = "Lieferanten"
-        Me.BelletraLabel1.BelletraWährungAnzeigen = False
+        Me.BelletraLabel1.EvrovanWährungAnzeigen = False
         '
         'chkAlleLieferscheine
         '
@@ -324,7 +324,7 @@ Partial Class ELSFinder
         Me.grdLieferscheine.ShowCellToolTips = False
         Me.grdLieferscheine.Size = New System.Drawing.Size(314, 400)
         Me.grdLieferscheine.TabIndex = 2
-        Me.grdLieferscheine.BelletraDGVColsNotInvisible = Nothing
+        Me.grdLieferscheine.EvrovanDGVColsNotInvisible = Nothing
         DataGridViewDefaultColumn5.DisplayIndex = 0
         DataGridViewDefaultColumn5.Name = "Verarbeiten"
         DataGridViewDefaultColumn5.Width = 60
@@ -349,18 +349,18 @@ Partial Class ELSFinder
         DataGridViewDefaultColumn12.Name = "StatusNr"
         DataGridViewDefaultColumn12.Visible = False
         DataGridViewDefaultColumn12.Width = 20
-        Me.grdLieferscheine.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn5)
-        Me.grdLieferscheine.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn6)
-        Me.grdLieferscheine.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn7)
-        Me.grdLieferscheine.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn8)
-        Me.grdLieferscheine.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn9)
-        Me.grdLieferscheine.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn10)
-        Me.grdLieferscheine.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn11)
-        Me.grdLieferscheine.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn12)
-        Me.grdLieferscheine.BelletraDGVEditColumns = Nothing
-        Me.grdLieferscheine.BelletraDGVRegistryKey = "Frm_ElsFinder_Lieferscheine"
-        Me.grdLieferscheine.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.NichtSpeichern
-        Me.grdLieferscheine.BelletraDGVStyle = True
+        Me.grdLieferscheine.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn5)
+        Me.grdLieferscheine.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn6)
+        Me.grdLieferscheine.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn7)
+        Me.grdLieferscheine.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn8)
+        Me.grdLieferscheine.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn9)
+        Me.grdLieferscheine.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn10)
+        Me.grdLieferscheine.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn11)
+        Me.grdLieferscheine.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn12)
+        Me.grdLieferscheine.EvrovanDGVEditColumns = Nothing
+        Me.grdLieferscheine.EvrovanDGVRegistryKey = "Frm_ElsFinder_Lieferscheine"
+        Me.grdLieferscheine.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
+        Me.grdLieferscheine.EvrovanDGVStyle = True
         '
         'BelletraLabel2
         '
@@ -372,7 +372,7 @@ Partial Class ELSFinder
         Me.BelletraLabel2.Size = New System.Drawing.Size(104, 20)
         Me.BelletraLabel2.TabIndex = 1
         Me.BelletraLabel2.Text = "Lieferscheine"
-        Me.BelletraLabel2.BelletraWährungAnzeigen = False
+        Me.BelletraLabel2.EvrovanWährungAnzeigen = False
         '
         'chkAllePositionen
         '
@@ -454,7 +454,7 @@ Partial Class ELSFinder
         Me.grdPositionen.ShowRowErrors = False
         Me.grdPositionen.Size = New System.Drawing.Size(641, 400)
         Me.grdPositionen.TabIndex = 29
-        Me.grdPositionen.BelletraDGVColsNotInvisible = Nothing
+        Me.grdPositionen.EvrovanDGVColsNotInvisible = Nothing
         DataGridViewDefaultColumn13.DisplayIndex = 0
         DataGridViewDefaultColumn13.Name = "ELSID"
         DataGridViewDefaultColumn13.Visible = False
@@ -492,23 +492,23 @@ Partial Class ELSFinder
         DataGridViewDefaultColumn25.DisplayIndex = 0
         DataGridViewDefaultColumn25.Name = "ELSText"
         DataGridViewDefaultColumn25.Visible = False
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn13)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn14)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn15)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn16)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn17)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn18)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn19)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn20)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn21)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn22)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn23)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn24)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(DataGridViewDefaultColumn25)
-        Me.grdPositionen.BelletraDGVEditColumns = Nothing
-        Me.grdPositionen.BelletraDGVRegistryKey = "Frm_ElsFinder_Positionen"
-        Me.grdPositionen.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.NichtSpeichern
-        Me.grdPositionen.BelletraDGVStyle = True
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn13)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn14)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn15)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn16)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn17)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn18)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn19)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn20)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn21)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn22)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn23)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn24)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn25)
+        Me.grdPositionen.EvrovanDGVEditColumns = Nothing
+        Me.grdPositionen.EvrovanDGVRegistryKey = "Frm_ElsFinder_Positionen"
+        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
+        Me.grdPositionen.EvrovanDGVStyle = True
         '
         'lbl_PosBeschreibung
         '
@@ -520,7 +520,7 @@ Partial Class ELSFinder
         Me.lbl_PosBeschreibung.Size = New System.Drawing.Size(157, 20)
         Me.lbl_PosBeschreibung.TabIndex = 2
         Me.lbl_PosBeschreibung.Text = "Gelieferte Positionen"
-        Me.lbl_PosBeschreibung.BelletraWährungAnzeigen = False
+        Me.lbl_PosBeschreibung.EvrovanWährungAnzeigen = False
         '
         'Menue
         '
@@ -693,16 +693,16 @@ Partial Class ELSFinder
         Me.tbxStatusZeile.TabIndex = 30
         Me.tbxStatusZeile.Text = "ELS Verarbeitung"
         Me.tbxStatusZeile.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.tbxStatusZeile.BelletraDataBoundProzentBox = False
-        Me.tbxStatusZeile.BelletraFormatEnabled = False
-        Me.tbxStatusZeile.BelletraFormatString = "#,##0.00"
-        Me.tbxStatusZeile.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.keineFormatierung
-        Me.tbxStatusZeile.BelletraOnFocusCursorOnTextEnd = False
-        Me.tbxStatusZeile.BelletraOnFocusTextSelected = False
-        Me.tbxStatusZeile.BelletraProzentAusgabeAktivieren = False
-        Me.tbxStatusZeile.BelletraProzentText = "0,00000"
-        Me.tbxStatusZeile.BelletraSetDefaultValue = True
-        Me.tbxStatusZeile.BelletraWinContextMenuEnabled = True
+        Me.tbxStatusZeile.EvrovanDataBoundProzentBox = False
+        Me.tbxStatusZeile.EvrovanFormatEnabled = False
+        Me.tbxStatusZeile.EvrovanFormatString = "#,##0.00"
+        Me.tbxStatusZeile.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.tbxStatusZeile.EvrovanOnFocusCursorOnTextEnd = False
+        Me.tbxStatusZeile.EvrovanOnFocusTextSelected = False
+        Me.tbxStatusZeile.EvrovanProzentAusgabeAktivieren = False
+        Me.tbxStatusZeile.EvrovanProzentText = "0,00000"
+        Me.tbxStatusZeile.EvrovanSetDefaultValue = True
+        Me.tbxStatusZeile.EvrovanWinContextMenuEnabled = True
         '
         'ELSFinder
         '
@@ -714,8 +714,8 @@ Partial Class ELSFinder
         Me.Name = "ELSFinder"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "ELS Finder"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = -9
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = -9
         Me.spcMain.Panel1.ResumeLayout(False)
         Me.spcMain.Panel2.ResumeLayout(False)
         Me.spcMain.Panel2.PerformLayout()
@@ -746,42 +746,42 @@ Partial Class ELSFinder
 
     End Sub
 
-    Friend WithEvents spcMain As Belletra.Controls.BelletraSplitContainer
-    Friend WithEvents spcClient As Belletra.Controls.BelletraSplitContainer
-    Friend WithEvents Menue As Belletra.Controls.BelletraToolStrip
+    Friend WithEvents spcMain As Quatero.Controls.EvrovanSplitContainer
+    Friend WithEvents spcClient As Quatero.Controls.EvrovanSplitContainer
+    Friend WithEvents Menue As Quatero.Controls.EvrovanToolStrip
     Friend WithEvents btnELSAbholen As ToolStripButton
     Friend WithEvents btnELSVerarbeiten As ToolStripButton
     Friend WithEvents ToolStripSeparator4 As ToolStripSeparator
     Friend WithEvents cbxZeitraum As System.Windows.Forms.ToolStripComboBox
     Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents BelletraLabel1 As Belletra.Basis.Controls.BelletraLabel
-    Friend WithEvents BelletraLabel2 As Belletra.Basis.Controls.BelletraLabel
-    Friend WithEvents lbl_PosBeschreibung As Belletra.Basis.Controls.BelletraLabel
+    Friend WithEvents BelletraLabel1 As Quatero.Controls.EvrovanLabel
+    Friend WithEvents BelletraLabel2 As Quatero.Controls.EvrovanLabel
+    Friend WithEvents lbl_PosBeschreibung As Quatero.Controls.EvrovanLabel
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents cbxLieferant As System.Windows.Forms.ToolStripComboBox
     Friend WithEvents chkAlleLieferanten As CheckBox
     Friend WithEvents ToolTip1 As ToolTip
-    Friend WithEvents bNavLieferanten As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents bNavLieferanten As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As ToolStripSeparator
-    Friend WithEvents grdLieferanten As Belletra.Basis.Controls.BelletraDataGridView
+    Friend WithEvents grdLieferanten As Quatero.Controls.EvrovanDataGridView
     Friend WithEvents chkAlleLieferscheine As CheckBox
-    Friend WithEvents bNavLieferscheine As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents bNavLieferscheine As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents ToolStripLabel3 As ToolStripLabel
     Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
-    Friend WithEvents grdLieferscheine As Belletra.Basis.Controls.BelletraDataGridView
-    Friend WithEvents bnavPositionen As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents grdLieferscheine As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bnavPositionen As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents ToolStripLabel4 As ToolStripLabel
     Friend WithEvents ToolStripSeparator3 As ToolStripSeparator
-    Friend WithEvents grdPositionen As Belletra.Basis.Controls.BelletraDataGridView
+    Friend WithEvents grdPositionen As Quatero.Controls.EvrovanDataGridView
     Friend WithEvents ToolStripButton1 As ToolStripButton
     Friend WithEvents ToolStripLabel5 As ToolStripLabel
     Friend WithEvents cbxDarstellung As ToolStripComboBox
     Friend WithEvents chkAllePositionen As CheckBox
     Friend WithEvents ToolStripLabel6 As ToolStripLabel
     Friend WithEvents cbxErgebnisFilter As ToolStripComboBox
-    Friend WithEvents tbxStatusZeile As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents tbxStatusZeile As Quatero.Controls.EvrovanTextBox
     Friend WithEvents tsb_LieferantZuweisen As ToolStripButton
     Friend WithEvents ToolStripSeparator5 As ToolStripSeparator
     Friend WithEvents lbl_VerarbeitenSumme As ToolStripLabel

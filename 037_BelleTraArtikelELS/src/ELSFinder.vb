@@ -1,12 +1,12 @@
 Imports System.IO
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
 Imports Belletra.Basis.Kernel
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.FormsCore
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.FormsCore
 Imports Belletra.Basis.Logging
-Imports Belletra.Basis.Controls
+Imports Quatero.Controls
 Imports Microsoft.Office.Interop
 
 
@@ -16,7 +16,7 @@ Imports Microsoft.Office.Interop
 ''' Processing runs in the Access application.
 ''' </summary>
 Public Class ELSFinder
-    Inherits BelletraForm
+    Inherits EvrovanForm
 
     Private m_LieferantenSQLRe As SqlConnectResult
     Private m_LieferscheineSQLRe As SqlConnectResult
@@ -439,9 +439,9 @@ Public Class ELSFinder
     ''' </summary>
     Private Sub UpdateZeitraum()
 
-        Dim result As Belletra.Basis.Forms.BelletraMsgBoxResult
-        result = BelletraMsgBox.Show("Bestellvorgänge werden gesucht", BelletraMsgBoxStyle.YesNoUserButtons, "Bestellvorgänge zuweisen", "nicht zuweisen", "Bestellvorgäng suchen")
-        If result = BelletraMsgBoxResult.Yes Then
+        Dim result As Quatero.Basis.Forms.EvrovanMsgBoxResult
+        result = EvrovanMsgBox.Show("Bestellvorgänge werden gesucht", EvrovanMsgBoxStyle.YesNoUserButtons, "Bestellvorgänge zuweisen", "nicht zuweisen", "Bestellvorgäng suchen")
+        If result = EvrovanMsgBoxResult.EvrovanYes Then
             StatusAnzeigen("Vorhandene Bestellvorgänge werden gesucht und zugeordnet - Bitte warten", True)
 
             Me.Cursor = Cursors.WaitCursor
@@ -744,7 +744,7 @@ Public Class ELSFinder
     ''' Colours a row by its status value: 4 red, 3 orange, 1 and 2 green, any other value default.
     ''' StatusFeld must name a column of grd.
     ''' </summary>
-    Public Sub PositionenZeilenFarbeSetzen(ByRef grd As BelletraDataGridView, ByRef e As DataGridViewCellPaintingEventArgs, Optional StatusFeld As String = "StatusNr")
+    Public Sub PositionenZeilenFarbeSetzen(ByRef grd As EvrovanDataGridView, ByRef e As DataGridViewCellPaintingEventArgs, Optional StatusFeld As String = "StatusNr")
         Try
             If e.RowIndex >= 0 AndAlso Not (grd Is Nothing) AndAlso grd.ColumnCount > 0 AndAlso grd.RowCount > 0 Then
                 If UtilInt.NZ(grd(StatusFeld, e.RowIndex).Value) = 4 Then
@@ -817,7 +817,7 @@ Public Class ELSFinder
             Me.Cursor = Cursors.Default
 
         Else
-            BelletraMsgBox.Show("Es wurden keine Positionen zum Verarbeiten gefunden. Verarbeitung wird abgebrochen", BelletraMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Es wurden keine Positionen zum Verarbeiten gefunden. Verarbeitung wird abgebrochen", EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
 
         setZusammenfassung(False)
@@ -909,7 +909,7 @@ Public Class ELSFinder
         Me.Cursor = Cursors.WaitCursor
 
         Try
-            If BelletraMsgBox.Show("Sollen jetzt die Elektronischen Lieferscheine von " & ZielFormat & " abgeholt werden?", BelletraMsgBoxStyle.YesNo) = BelletraMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Sollen jetzt die Elektronischen Lieferscheine von " & ZielFormat & " abgeholt werden?", EvrovanMsgBoxStyle.ButtonYesNo) = EvrovanMsgBoxResult.EvrovanYes Then
                 Libras.Run("initELSForDotNet", ZielFormat)
                 Me.BringToFront()
                 Init()
@@ -975,7 +975,7 @@ Public Class ELSFinder
         bereitsExistierendeVerkehrsnummer = Not Daten.SqlConnector.DLookUp("VerkehrsNr", "Adressen_LieferantVerkehrsnummer", "VerkehrsNr = '" & Replace(VKN, "'", "''") & "'") = ""
 
         If bereitsExistierendeVerkehrsnummer Then
-            BelletraMsgBox.Show("Diese Verkehrsnummer ist bereits einem Lieferanten zugeordnet. Mehrfache Zuweisung einer Verkehrsnummer zu mehreren Lieferanten ist nicht möglich.", BelletraMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Diese Verkehrsnummer ist bereits einem Lieferanten zugeordnet. Mehrfache Zuweisung einer Verkehrsnummer zu mehreren Lieferanten ist nicht möglich.", EvrovanMsgBoxStyle.ButtonOKOnly)
         Else
 
             Dim zuweisung As New LieferantZuweisen
@@ -997,10 +997,10 @@ Public Class ELSFinder
             If Not VKN = "" Then
                 lieferantZuweisen(VKN)
             Else
-                BelletraMsgBox.Show("Für den aktuell ausgewählten Lieferanten wurde keine Verkehrsnummer mitgeliefert. Zuweisung nicht möglich.", BelletraMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("Für den aktuell ausgewählten Lieferanten wurde keine Verkehrsnummer mitgeliefert. Zuweisung nicht möglich.", EvrovanMsgBoxStyle.ButtonOKOnly)
             End If
         Catch ex As Exception
-            BelletraMsgBox.Show("Es wurde kein Datensatz ausgewählt. Aktion wird abgebrochen", BelletraMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Es wurde kein Datensatz ausgewählt. Aktion wird abgebrochen", EvrovanMsgBoxStyle.ButtonOKOnly)
         End Try
 
     End Sub
@@ -1042,7 +1042,7 @@ Public Class ELSFinder
         btnELSVerarbeiten.Visible = False
 
 
-        PopUpCore.PopUpBilder = Belletra.Basis.App.Bilder.ImageListMenueImage
+        PopUpCore.PopUpBilder = Quatero.Basis.App.Bilder.ImageListMenueImage
 
 
     End Sub

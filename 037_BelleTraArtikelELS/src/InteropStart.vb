@@ -1,5 +1,5 @@
 Imports Microsoft.Win32
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.Datenbank
 
 ''' <summary>
 ''' These IDs must match the constants below. Changing them breaks COM clients that registered the
@@ -24,7 +24,7 @@ Public Class InteropStart
             frm.setLiBraSObject(objAc)
             frm.Show()
         Else
-            Belletra.Basis.Forms.BelletraMsgBox.Show("Es konnte keine Verbindung zu LiBraS aufgebaut werden. Bitte wenden Sie sich an den Fabrikam Support", Belletra.Basis.Forms.BelletraMsgBoxStyle.OKOnly)
+            Quatero.Basis.Forms.EvrovanMsgBox.Show("Es konnte keine Verbindung zu LiBraS aufgebaut werden. Bitte wenden Sie sich an den Fabrikam Support", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
     End Sub
 

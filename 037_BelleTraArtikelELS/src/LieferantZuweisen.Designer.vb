@@ -22,10 +22,10 @@ Partial Class LieferantZuweisen
     'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
-        Dim BelletraDataGridViewDefaultColumn1 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn1 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(LieferantZuweisen))
-        Me.grdLieferanten = New Belletra.Basis.Controls.BelletraDataGridView()
-        Me.Menue = New Belletra.Controls.BelletraToolStrip()
+        Me.grdLieferanten = New Quatero.Controls.EvrovanDataGridView()
+        Me.Menue = New Quatero.Controls.EvrovanToolStrip()
         Me.cmd_OK = New System.Windows.Forms.ToolStripButton()
         Me.cmd_Abbrechen = New System.Windows.Forms.ToolStripButton()
         Me.txt_LieferantSuchen = New System.Windows.Forms.ToolStripTextBox()
@@ -61,15 +61,15 @@ Partial Class LieferantZuweisen
         Me.grdLieferanten.ShowCellToolTips = False
         Me.grdLieferanten.Size = New System.Drawing.Size(762, 244)
         Me.grdLieferanten.TabIndex = 4
-        Me.grdLieferanten.BelletraDGVColsNotInvisible = Nothing
+        Me.grdLieferanten.EvrovanDGVColsNotInvisible = Nothing
         BelletraDataGridViewDefaultColumn1.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn1.Name = "AdressID"
         BelletraDataGridViewDefaultColumn1.Visible = False
-        Me.grdLieferanten.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
-        Me.grdLieferanten.BelletraDGVEditColumns = Nothing
-        Me.grdLieferanten.BelletraDGVRegistryKey = "Frm_ElsFinder_LieferantZuweisung2"
-        Me.grdLieferanten.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.SaveAll
-        Me.grdLieferanten.BelletraDGVStyle = True
+        Me.grdLieferanten.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
+        Me.grdLieferanten.EvrovanDGVEditColumns = Nothing
+        Me.grdLieferanten.EvrovanDGVRegistryKey = "Frm_ElsFinder_LieferantZuweisung2"
+        Me.grdLieferanten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
+        Me.grdLieferanten.EvrovanDGVStyle = True
         '
         'Menue
         '
@@ -212,8 +212,8 @@ Partial Class LieferantZuweisen
 
     End Sub
 
-    Friend WithEvents grdLieferanten As Belletra.Basis.Controls.BelletraDataGridView
-    Friend WithEvents Menue As Belletra.Controls.BelletraToolStrip
+    Friend WithEvents grdLieferanten As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents Menue As Quatero.Controls.EvrovanToolStrip
     Friend WithEvents cmd_OK As System.Windows.Forms.ToolStripButton
     Friend WithEvents cmd_Abbrechen As System.Windows.Forms.ToolStripButton
     Friend WithEvents cmd_MitVKN As System.Windows.Forms.ToolStripButton

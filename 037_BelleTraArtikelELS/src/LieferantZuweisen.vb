@@ -1,11 +1,11 @@
-Imports Belletra.Basis.Controls
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Forms
+Imports Quatero.Controls
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Forms
 Public Class LieferantZuweisen
 
     Private strVKN As String = ""
 
-    Private m_LieferantenSQL As Belletra.Basis.Datenbank.SqlConnectResult
+    Private m_LieferantenSQL As Quatero.Basis.Datenbank.SqlConnectResult
 
     Private BSLieferant As New System.Windows.Forms.BindingSource
 
@@ -73,7 +73,7 @@ Public Class LieferantZuweisen
                 clsPushNotification.showPushInfo("Es wurden keine Lieferanten gefunden. Bitte ändern Sie Ihre Suchangaben.", Me, 10)
             End If
         Catch ex As Exception
-            BelletraMsgBox.Show("Es ist ein Fehler beim abrufen der Daten aufgetreten. Bitte versuchen Sie es erneut oder kontaktieren Sie den Musterhaus Support.", BelletraMsgBoxStyle.Warning)
+            EvrovanMsgBox.Show("Es ist ein Fehler beim abrufen der Daten aufgetreten. Bitte versuchen Sie es erneut oder kontaktieren Sie den Musterhaus Support.", EvrovanMsgBoxStyle.PictureExclamation)
         End Try
 
     End Sub
@@ -90,8 +90,8 @@ Public Class LieferantZuweisen
         Try
             ' Without a current row, tempAdressID stays empty, so nothing is written and the
             ' dialog stays open.
-            tempAdressID = Belletra.Basis.Datentypen.UtilString.NZ(grdLieferanten.CurrentRow.Cells("AdressID").Value, "")
-            tempVKN = Belletra.Basis.Datentypen.UtilString.NZ(grdLieferanten.CurrentRow.Cells("Verkehrsnummer").Value, "")
+            tempAdressID = Quatero.Basis.Datentypen.UtilString.NZ(grdLieferanten.CurrentRow.Cells("AdressID").Value, "")
+            tempVKN = Quatero.Basis.Datentypen.UtilString.NZ(grdLieferanten.CurrentRow.Cells("Verkehrsnummer").Value, "")
         Catch ex As Exception
         End Try
 
@@ -100,7 +100,7 @@ Public Class LieferantZuweisen
             ' The current number is read again from the database, not from the grid. If it is
             ' empty, the main column is set; otherwise the new number goes into the extra-number
             ' table.
-            If Belletra.Basis.Datentypen.UtilString.NZ(Daten.SqlConnector.DLookUp("VerkehrsNr", "Adressen", "AdressID = " & tempAdressID), "") = "" Then
+            If Quatero.Basis.Datentypen.UtilString.NZ(Daten.SqlConnector.DLookUp("VerkehrsNr", "Adressen", "AdressID = " & tempAdressID), "") = "" Then
                 Daten.SqlConnector.RunSql("UPDATE Adressen set VerkehrsNr = '" & Replace(lbl_VKN.Text, "'", "''") & "' WHERE AdressID=" & tempAdressID, False, True, 30)
             Else
                 Daten.SqlConnector.RunSql("INSERT INTO Adressen_LieferantVerkehrsnummer (LieferantID, VerkehrsNr) Values (" & tempAdressID & ",'" & Replace(lbl_VKN.Text, "'", "''") & "')", False, True, 30)

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 Public Class AdrConnect
-    Public Shared Property SqlConnector As Belletra.Basis.Datenbank.SQLConnector = New Belletra.Basis.Datenbank.SQLConnector
+    Public Shared Property SqlConnector As Quatero.Basis.Datenbank.SQLConnector = New Quatero.Basis.Datenbank.SQLConnector
 
 #Region "Suche"
     Public Shared Function DatenSuche(SuchBegriff As String, UnterGruppe As Integer, Gruppe As AdrGruppe, AlleFelderDurchsuchen As Boolean, Optional Eingrenzung As EingrenzungSuche = EingrenzungSuche.Keine, Optional LieferantArt As LieferantTypSuchFilter = LieferantTypSuchFilter.Alles) As DataTable
@@ -18,7 +18,7 @@ Public Class AdrConnect
         If Gruppe = AdrGruppe.Alle Then GruppeEgal = 1
 
 
-        If Belletra.Basis.Datentypen.UtilString.IsStringLeer(SuchBegriff) Then
+        If Quatero.Basis.Datentypen.UtilString.IsStringLeer(SuchBegriff) Then
             SQL_Suchwort = "%"
         Else
             SQL_Suchwort = "%" & SuchBegriff & "%"
@@ -107,10 +107,10 @@ Public Class AdrConnect
         Dim result As DataTable
         Dim SuchBegriffe() As String = SplittSuchbegriff(SuchBegriff)
         If UngenaueSuche = False AndAlso
-            Belletra.Basis.Datentypen.UtilString.IsStringLeer(SuchBegriffe(0)) = False AndAlso
-            Belletra.Basis.Datentypen.UtilString.Left(SuchBegriffe(0), 1) <> "@" AndAlso SuchBegriffe(0).Length > 2 AndAlso
+            Quatero.Basis.Datentypen.UtilString.IsStringLeer(SuchBegriffe(0)) = False AndAlso
+            Quatero.Basis.Datentypen.UtilString.Left(SuchBegriffe(0), 1) <> "@" AndAlso SuchBegriffe(0).Length > 2 AndAlso
             Left(SuchBegriffe(0), 1) = "%" Then
-            SuchBegriffe(0) = Belletra.Basis.Datentypen.UtilString.Right(SuchBegriffe(0), SuchBegriffe(0).Length - 1)
+            SuchBegriffe(0) = Quatero.Basis.Datentypen.UtilString.Right(SuchBegriffe(0), SuchBegriffe(0).Length - 1)
         End If
         cmd.CommandType = CommandType.StoredProcedure
         cmd.CommandText = "AdrSuche"
@@ -133,7 +133,7 @@ Public Class AdrConnect
         End If
 
         If ErweitertFilter IsNot Nothing Then
-            If Belletra.Basis.Datentypen.UtilInt.NumLeer(ErweitertFilter.Gruppe) Then
+            If Quatero.Basis.Datentypen.UtilInt.NumLeer(ErweitertFilter.Gruppe) Then
                 cmd.Parameters.AddWithValue("@Gruppe", Gruppe)
             Else
                 cmd.Parameters.AddWithValue("@Gruppe", ErweitertFilter.Gruppe)
@@ -213,13 +213,13 @@ Public Class AdrConnect
         Dim Adr As New BelleTra.Adressen.Allgemein.Adresse(Nummer, Gruppe, EingrenzungSuche.Keine)
         Adr.Nachlesen()
         GetAnschrift = ""
-        If Belletra.Basis.Datentypen.UtilString.IsStringLeer(Adr.Anrede) = False Then GetAnschrift &= Adr.Anrede & vbNewLine
-        If Belletra.Basis.Datentypen.UtilString.IsStringLeer(Adr.Name1) = False Then GetAnschrift &= Adr.Name1 & vbNewLine
-        If Belletra.Basis.Datentypen.UtilString.IsStringLeer(Adr.Name2) = False Then GetAnschrift &= Adr.Name2 & vbNewLine
-        If Belletra.Basis.Datentypen.UtilString.IsStringLeer(Adr.Strasse) = False Then GetAnschrift &= Adr.Strasse & vbNewLine
-        If Belletra.Basis.Datentypen.UtilString.IsStringLeer(Adr.PLZ) = False Then GetAnschrift &= Adr.PLZ & " "
-        If Belletra.Basis.Datentypen.UtilString.IsStringLeer(Adr.Ort) = False Then GetAnschrift &= Adr.Ort
-        If Belletra.Basis.Datentypen.UtilString.IsStringLeer(Adr.Land) = False Then GetAnschrift &= vbNewLine & Adr.Land
+        If Quatero.Basis.Datentypen.UtilString.IsStringLeer(Adr.Anrede) = False Then GetAnschrift &= Adr.Anrede & vbNewLine
+        If Quatero.Basis.Datentypen.UtilString.IsStringLeer(Adr.Name1) = False Then GetAnschrift &= Adr.Name1 & vbNewLine
+        If Quatero.Basis.Datentypen.UtilString.IsStringLeer(Adr.Name2) = False Then GetAnschrift &= Adr.Name2 & vbNewLine
+        If Quatero.Basis.Datentypen.UtilString.IsStringLeer(Adr.Strasse) = False Then GetAnschrift &= Adr.Strasse & vbNewLine
+        If Quatero.Basis.Datentypen.UtilString.IsStringLeer(Adr.PLZ) = False Then GetAnschrift &= Adr.PLZ & " "
+        If Quatero.Basis.Datentypen.UtilString.IsStringLeer(Adr.Ort) = False Then GetAnschrift &= Adr.Ort
+        If Quatero.Basis.Datentypen.UtilString.IsStringLeer(Adr.Land) = False Then GetAnschrift &= vbNewLine & Adr.Land
     End Function
 
 
@@ -255,15 +255,15 @@ Public Class AdrConnect
         cmd.Parameters("@ReturnText").Value = ""
         cmd.Parameters("@ReturnText").Direction = ParameterDirection.InputOutput
         cmd.ExecuteNonQuery()
-        result.ReturnCode = Belletra.Basis.Datentypen.UtilInt.NZ(cmd.Parameters("@ReturnCode").Value)
-        result.ReturnText = Belletra.Basis.Datentypen.UtilString.NZ(cmd.Parameters("@ReturnText").Value)
+        result.ReturnCode = Quatero.Basis.Datentypen.UtilInt.NZ(cmd.Parameters("@ReturnCode").Value)
+        result.ReturnText = Quatero.Basis.Datentypen.UtilString.NZ(cmd.Parameters("@ReturnText").Value)
         If result.ReturnCode > 0 Then
             result.Gelöscht = False
             If MeldungAusgeben Then
                 MsgBox(result.ReturnText & vbNewLine & IIf(Gruppe = AdrGruppe.Personal, "Personal", "Adresse") & " " & Nummer & " wurde nicht gelöscht!", MsgBoxStyle.Exclamation, "Hinweis")
             End If
         Else
-            Belletra.Basis.ProgLog.Anlegen(Basis.Logging.LibrasModul.Adressverwaltung, IIf(Gruppe = AdrGruppe.Personal, "Personal", "Adresse") & " " & Nummer & " gelöscht", Belletra.Basis.Logging.Wichtigkeit.Normal)
+            Quatero.Basis.ProgLog.Anlegen(Basis.Logging.LibrasModul.Adressverwaltung, IIf(Gruppe = AdrGruppe.Personal, "Personal", "Adresse") & " " & Nummer & " gelöscht", Belletra.Basis.Logging.Wichtigkeit.Normal)
             result.Gelöscht = True
         End If
         Return result
@@ -284,7 +284,7 @@ Public Class AdrConnect
         cmd.CommandText = SQL
         Dim dat As DataTable = SqlConnector.GetData(cmd, False)
         If dat IsNot Nothing AndAlso dat.Rows.Count > 0 Then
-            AnzArtikelBestellungen = Belletra.Basis.Datentypen.UtilInt.NZ(dat.Rows(0)("AnzBestellungen"))
+            AnzArtikelBestellungen = Quatero.Basis.Datentypen.UtilInt.NZ(dat.Rows(0)("AnzBestellungen"))
         End If
         If AnzArtikelBestellungen > 0 Then Return True
 
@@ -295,7 +295,7 @@ Public Class AdrConnect
         cmd.CommandText = SQL
         dat = SqlConnector.GetData(cmd, False)
         If dat IsNot Nothing AndAlso dat.Rows.Count > 0 Then
-            AnzFaktura = Belletra.Basis.Datentypen.UtilInt.NZ(dat.Rows(0)("AnzFaktura"))
+            AnzFaktura = Quatero.Basis.Datentypen.UtilInt.NZ(dat.Rows(0)("AnzFaktura"))
         End If
         If AnzFaktura > 0 Then Return True
 
@@ -306,7 +306,7 @@ Public Class AdrConnect
         cmd.CommandText = SQL
         dat = SqlConnector.GetData(cmd, False)
         If dat IsNot Nothing AndAlso dat.Rows.Count > 0 Then
-            AnzVerlagszuweisung = Belletra.Basis.Datentypen.UtilInt.NZ(dat.Rows(0)("AnzVerlagszuweisung"))
+            AnzVerlagszuweisung = Quatero.Basis.Datentypen.UtilInt.NZ(dat.Rows(0)("AnzVerlagszuweisung"))
         End If
         If AnzVerlagszuweisung > 0 Then Return True
 
@@ -344,7 +344,7 @@ Public Class AdrConnect
                     Adr.Nachlesen()
                     Adr.Kunde_deaktiv = True
                     Adr.Speichern()
-                    Belletra.Basis.Forms.BelletraMsgBox.Show("Löschen nicht möglich! Adressen wurde auf deaktiv gesetzt da bereits eine Alphabuch Kundennummer vergeben worden ist.", Belletra.Basis.Forms.BelletraMsgBoxStyle.OkOnly)
+                    Quatero.Basis.Forms.EvrovanMsgBox.Show("Löschen nicht möglich! Adressen wurde auf deaktiv gesetzt da bereits eine Alphabuch Kundennummer vergeben worden ist.", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly)
                     Return New AdrLöschenResult With {.Gelöscht = False, .ReturnCode = 100, .ReturnText = "AlphaBuch Kunde - Löschen nicht möglich! Adressen wurde auf deaktiv gesetzt."}
                 End If
             End Using
@@ -367,22 +367,22 @@ Public Class AdrConnect
         cmd.Parameters("@ReturnText").Value = ""
         cmd.Parameters("@ReturnText").Direction = ParameterDirection.InputOutput
         cmd.ExecuteNonQuery()
-        result.ReturnCode = Belletra.Basis.Datentypen.UtilInt.NZ(cmd.Parameters("@ReturnCode").Value)
-        result.ReturnText = Belletra.Basis.Datentypen.UtilString.NZ(cmd.Parameters("@ReturnText").Value)
+        result.ReturnCode = Quatero.Basis.Datentypen.UtilInt.NZ(cmd.Parameters("@ReturnCode").Value)
+        result.ReturnText = Quatero.Basis.Datentypen.UtilString.NZ(cmd.Parameters("@ReturnText").Value)
         If result.ReturnCode > 0 Then
             result.Gelöscht = False
             If MeldungAusgeben Then
                 MsgBox(result.ReturnText & vbNewLine & IIf(Gruppe = AdrGruppe.Personal, "Personal", IIf(Gruppe = AdrGruppe.Lieferant, "Lieferant", "Adresse")) & " " & Nummer & " wurde nicht gelöscht!", MsgBoxStyle.Exclamation, "Hinweis")
             End If
         Else
-            Belletra.Basis.ProgLog.Anlegen(Basis.Logging.LibrasModul.Adressverwaltung, IIf(Gruppe = AdrGruppe.Personal, "Personal", IIf(Gruppe = AdrGruppe.Lieferant, "Lieferant", "Adresse")) & " " & Nummer & " (Gruppe " & Gruppe & ") gelöscht", Belletra.Basis.Logging.Wichtigkeit.Normal)
+            Quatero.Basis.ProgLog.Anlegen(Basis.Logging.LibrasModul.Adressverwaltung, IIf(Gruppe = AdrGruppe.Personal, "Personal", IIf(Gruppe = AdrGruppe.Lieferant, "Lieferant", "Adresse")) & " " & Nummer & " (Gruppe " & Gruppe & ") gelöscht", Belletra.Basis.Logging.Wichtigkeit.Normal)
             result.Gelöscht = True
         End If
         Return result
     End Function
 
     Public Shared Sub AdresseAnlegen(Gruppe As AdrGruppe, AdresseAngelegtCallback As DelAdresseAngelegt)
-        Dim tmoClass As New Belletra.Basis.Datentypen.ClassLoader("BelleTra.Adressen, Version=1.0.0.0, Culture=neutral, PublicKeyToken=0dd7bcc04dae9d94", "C:\belletra.net\DLLs-Elrazo\BelleTra.Adressen.dll", "BelleTra.Adressen.AdrConnect")
+        Dim tmoClass As New Quatero.Basis.Datentypen.ClassLoader("BelleTra.Adressen, Version=1.0.0.0, Culture=neutral, PublicKeyToken=0dd7bcc04dae9d94", "C:\belletra.net\DLLs-Elrazo\BelleTra.Adressen.dll", "BelleTra.Adressen.AdrConnect")
         Dim tmo As Object = Nothing
         Try
             tmo = tmoClass.GetInctance()
@@ -410,7 +410,7 @@ Public Class AdrConnect
     End Sub
 
     Public Shared Sub AdresseAnlegenMitName(SuchName As String, Gruppe As AdrGruppe, AdresseAngelegtCallback As DelAdresseAngelegt)
-        Dim tmoClass As New Belletra.Basis.Datentypen.ClassLoader("BelleTra.Adressen, Version=1.0.0.0, Culture=neutral, PublicKeyToken=0dd7bcc04dae9d94", "C:\belletra.net\DLLs-Elrazo\BelleTra.Adressen.dll", "BelleTra.Adressen.AdrConnect")
+        Dim tmoClass As New Quatero.Basis.Datentypen.ClassLoader("BelleTra.Adressen, Version=1.0.0.0, Culture=neutral, PublicKeyToken=0dd7bcc04dae9d94", "C:\belletra.net\DLLs-Elrazo\BelleTra.Adressen.dll", "BelleTra.Adressen.AdrConnect")
         Dim tmo As Object = Nothing
         Try
             tmo = tmoClass.GetInctance()
@@ -438,7 +438,7 @@ Public Class AdrConnect
     End Sub
 
     Public Shared Sub AdresseAnzeigen(AdrNummer As Integer, AdrGruppe As AdrGruppe)
-        Dim tmoClass As New Belletra.Basis.Datentypen.ClassLoader("BelleTra.Adressen, Version=1.0.0.0, Culture=neutral, PublicKeyToken=0dd7bcc04dae9d94", "C:\belletra.net\DLLs-Elrazo\BelleTra.Adressen.dll", "BelleTra.Adressen.AdrConnect")
+        Dim tmoClass As New Quatero.Basis.Datentypen.ClassLoader("BelleTra.Adressen, Version=1.0.0.0, Culture=neutral, PublicKeyToken=0dd7bcc04dae9d94", "C:\belletra.net\DLLs-Elrazo\BelleTra.Adressen.dll", "BelleTra.Adressen.AdrConnect")
         Dim tmo As Object = tmoClass.GetInctance()
 
 
@@ -448,7 +448,7 @@ Public Class AdrConnect
     End Sub
 
     Public Shared Function AdresseAnzeigenNeuÖffnen(AdrNummer As Integer, AdrGruppe As AdrGruppe)
-        Dim tmoClass As New Belletra.Basis.Datentypen.ClassLoader("BelleTra.Adressen, Version=1.0.0.0, Culture=neutral, PublicKeyToken=0dd7bcc04dae9d94", "C:\belletra.net\DLLs-Elrazo\BelleTra.Adressen.dll", "BelleTra.Adressen.AdrConnect")
+        Dim tmoClass As New Quatero.Basis.Datentypen.ClassLoader("BelleTra.Adressen, Version=1.0.0.0, Culture=neutral, PublicKeyToken=0dd7bcc04dae9d94", "C:\belletra.net\DLLs-Elrazo\BelleTra.Adressen.dll", "BelleTra.Adressen.AdrConnect")
         Dim tmo As Object = tmoClass.GetInctance()
 
         If tmo IsNot Nothing Then
@@ -470,7 +470,7 @@ Public Class AdrConnect
 
     Public Shared Sub AdrStatistikBuchen(AdrNummer As Int64, Datum As Date, Quelle As Integer, VorgangsTyp As Integer, VorgangsNr As String, RechnungsNr As String, Netto As Double, Brutto As Double, Optional Bezeichnung As String = "", Optional AdrGruppe As AdrGruppe = AdrGruppe.Kunde, Optional VerrechnungMit_AdrGruppe As AdrGruppe = AdrGruppe.Kunde, Optional VerrechnungMit_AdrNummer As Integer = 0)
         Dim cmd As System.Data.SqlClient.SqlCommand = SqlConnector.CreateSqlCommand
-        Dim connResult As BelleTra.Basis.Datenbank.SqlConnectResult
+        Dim connResult As Quatero.Basis.Datenbank.SqlConnectResult
         Dim dr As DataRow
 
         cmd.Parameters.AddWithValue("@VorgangsTyp", VorgangsTyp)
@@ -478,7 +478,7 @@ Public Class AdrConnect
         cmd.Parameters.AddWithValue("@AdrGruppe", AdrGruppe)
         cmd.Parameters.AddWithValue("@AdrNummer", AdrNummer)
         cmd.Parameters.AddWithValue("@VorgangsNr", VorgangsNr)
-        If Belletra.Basis.Vorgaben.VorgabeBool.GetVorgabewert("RegieRechEindeutigInStatistik", True) AndAlso (VorgangsTyp = 100 Or VorgangsTyp = 110 Or VorgangsTyp = 120) Then
+        If Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("RegieRechEindeutigInStatistik", True) AndAlso (VorgangsTyp = 100 Or VorgangsTyp = 110 Or VorgangsTyp = 120) Then
             cmd.CommandText = "SELECT * FROM Adressenstatistik WHERE AdrGruppe=@AdrGruppe AND AdrNummer=@AdrNummer AND VorgangsNr=@VorgangsNr AND RechnungsNr=@RechnungsNr"
         Else
             cmd.CommandText = "SELECT * FROM Adressenstatistik WHERE AdrGruppe=@AdrGruppe AND AdrNummer=@AdrNummer AND VorgangsTyp=@VorgangsTyp AND RechnungsNr=@RechnungsNr"
@@ -500,7 +500,7 @@ Public Class AdrConnect
             connResult.DataTable.Rows(0)("Netto") = Netto
             connResult.DataTable.Rows(0)("Brutto") = Brutto
             If Trim(Bezeichnung) = "" Then Bezeichnung = " "
-            connResult.DataTable.Rows(0)("Bezeichnung") = Belletra.Basis.Datentypen.UtilString.Left(Bezeichnung, 100)
+            connResult.DataTable.Rows(0)("Bezeichnung") = Quatero.Basis.Datentypen.UtilString.Left(Bezeichnung, 100)
 
             If VerrechnungMit_AdrGruppe <> 0 AndAlso VerrechnungMit_AdrNummer <> 0 Then
                 connResult.DataTable.Rows(0)("VerrechnungMit_AdrGruppe") = VerrechnungMit_AdrGruppe
@@ -520,10 +520,10 @@ Public Class AdrConnect
         cmd.CommandText = "SELECT * FROM Adressenstatistik WHERE VorgangsTyp=@VorgangsTyp AND RechnungsNr=@RechnungsNr"
         Data = SqlConnector.GetData(cmd, False)
         If Data IsNot Nothing AndAlso Data.Rows.Count > 0 Then
-            Datum = Belletra.Basis.Datentypen.UtilDate.NZ(Data.Rows(0)("Datum"))
-            Netto = Belletra.Basis.Datentypen.UtilDouble.NZ(Data.Rows(0)("Netto"))
-            Brutto = Belletra.Basis.Datentypen.UtilDouble.NZ(Data.Rows(0)("Brutto"))
-            Bezeichnung = Belletra.Basis.Datentypen.UtilString.NZ(Data.Rows(0)("Bezeichnung"))
+            Datum = Quatero.Basis.Datentypen.UtilDate.NZ(Data.Rows(0)("Datum"))
+            Netto = Quatero.Basis.Datentypen.UtilDouble.NZ(Data.Rows(0)("Netto"))
+            Brutto = Quatero.Basis.Datentypen.UtilDouble.NZ(Data.Rows(0)("Brutto"))
+            Bezeichnung = Quatero.Basis.Datentypen.UtilString.NZ(Data.Rows(0)("Bezeichnung"))
             Return True
         Else
             Return False
@@ -547,23 +547,23 @@ Public Class AdrConnect
         Dim dt, dt2 As DataTable
         Dim result As KundeRabatt_Result = Nothing
         If FürKundeNr > 0 And RabattFürAnzahlArtikel > 0 Then
-            dt = Belletra.Basis.Datenbank.SQLConnect.GetData("SELECT Rabatt, StaffelRabatt_Aktiv" &
+            dt = Quatero.Basis.Datenbank.SQLConnect.GetData("SELECT Rabatt, StaffelRabatt_Aktiv" &
                                                                   " FROM Adressen" &
                                                                   " WHERE Gruppe=" & AdrGruppe.Kunde & " AND Nummer=" & FürKundeNr, False)
             If dt.Rows.Count > 0 Then
-                If Belletra.Basis.Datentypen.UtilBool.NZ(dt.Rows(0)("staffelRabatt_Aktiv"), False) = True Then
-                    Dim cmd As SqlCommand = Belletra.Basis.Datenbank.SQLConnect.CreateSqlCommand
+                If Quatero.Basis.Datentypen.UtilBool.NZ(dt.Rows(0)("staffelRabatt_Aktiv"), False) = True Then
+                    Dim cmd As SqlCommand = Quatero.Basis.Datenbank.SQLConnect.CreateSqlCommand
                     cmd.CommandText = "SELECT * FROM Artikel_Staffelrabatte_Global WHERE AbMenge<=@RabattFürAnzahlArtikel ORDER BY AbMenge DESC"
                     cmd.Parameters.Add("@RabattFürAnzahlArtikel", SqlDbType.Float).Value = RabattFürAnzahlArtikel
-                    dt2 = Belletra.Basis.Datenbank.SQLConnect.GetData(cmd, False)
+                    dt2 = Quatero.Basis.Datenbank.SQLConnect.GetData(cmd, False)
                     If dt2.Rows.Count > 0 Then
-                        result.Rabatt = Belletra.Basis.Datentypen.UtilDouble.NZ(dt2.Rows(0)("Rabatt"), 0)
-                        result.RundungAuf = Belletra.Basis.Datentypen.UtilDouble.NZ(dt2.Rows(0)("RundungAuf"), 0)
+                        result.Rabatt = Quatero.Basis.Datentypen.UtilDouble.NZ(dt2.Rows(0)("Rabatt"), 0)
+                        result.RundungAuf = Quatero.Basis.Datentypen.UtilDouble.NZ(dt2.Rows(0)("RundungAuf"), 0)
                         result.RabattTyp = KundeRabatt_Result.eKundeRabattTyp.GlobalerStaffelrabatt
                     End If
                 Else
-                    If Belletra.Basis.Datentypen.UtilDouble.NZ(dt.Rows(0)("Rabatt"), 0) <> 0 Then
-                        result.Rabatt = Belletra.Basis.Datentypen.UtilDouble.NZ(dt.Rows(0)("Rabatt"), 0)
+                    If Quatero.Basis.Datentypen.UtilDouble.NZ(dt.Rows(0)("Rabatt"), 0) <> 0 Then
+                        result.Rabatt = Quatero.Basis.Datentypen.UtilDouble.NZ(dt.Rows(0)("Rabatt"), 0)
                         result.RundungAuf = 0
                         result.RabattTyp = KundeRabatt_Result.eKundeRabattTyp.StandardKundeRabatt
                     End If
@@ -581,7 +581,7 @@ Public Class AdrConnect
         Dim objCache As Belletra.Basis.clsTimeCheckedData(Of Boolean) = Nothing
         If objAlphaLiefCache Is Nothing Then objAlphaLiefCache = New SortedList(Of Integer, Belletra.Basis.clsTimeCheckedData(Of Boolean))
         If objAlphaLiefCache.TryGetValue(AdrNummer, objCache) = False Then
-            objCache = New Belletra.Basis.clsTimeCheckedData(Of Boolean)(Function() Belletra.Basis.Vorgaben.VorgabeInt.GetVorgabewert("AlphaBuch_LieferantNr", 0) = AdrNummer)
+            objCache = New Belletra.Basis.clsTimeCheckedData(Of Boolean)(Function() Quatero.Basis.Vorgaben.VorgabeInt.GetVorgabewert("AlphaBuch_LieferantNr", 0) = AdrNummer)
             objAlphaLiefCache.Add(AdrNummer, objCache)
         End If
         Return objCache.Data
@@ -590,11 +590,11 @@ Public Class AdrConnect
     Public Shared Function AdminPasswortOK() As Boolean
         Dim AdminPasswort, eingabe As String
 
-        AdminPasswort = Belletra.Basis.Datentypen.UtilString.NZ(Adr_Verschluesseln(SqlConnector.DLookUp("SozialversicherungsNr", "Adressen", "Nummer=1 ANd Gruppe=4")), "")
+        AdminPasswort = Quatero.Basis.Datentypen.UtilString.NZ(Adr_Verschluesseln(SqlConnector.DLookUp("SozialversicherungsNr", "Adressen", "Nummer=1 ANd Gruppe=4")), "")
 
-        If Belletra.Basis.Datentypen.UtilString.IsStringLeer(AdminPasswort) Then Return True
+        If Quatero.Basis.Datentypen.UtilString.IsStringLeer(AdminPasswort) Then Return True
 
-        eingabe = Belletra.Basis.Forms.BelletraEingabeBox.ShowPasswordEingabe("Passwort", "Admin Passwort erforderlich", "")
+        eingabe = Quatero.Basis.Forms.EvrovanEingabeBox.ShowPasswordEingabe("Passwort", "Admin Passwort erforderlich", "")
         If AdminPasswort = eingabe Then
             Return True
         Else
@@ -606,7 +606,7 @@ Public Class AdrConnect
         Dim Laenge As Integer
         Dim Wert As Integer
 
-        If Belletra.Basis.Datentypen.UtilString.IsStringLeer(Passwort) Then Return ""
+        If Quatero.Basis.Datentypen.UtilString.IsStringLeer(Passwort) Then Return ""
 
         Adr_Verschluesseln = ""
         Laenge = Len(Passwort)

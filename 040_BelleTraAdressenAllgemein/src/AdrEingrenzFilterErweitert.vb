@@ -1,4 +1,4 @@
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 
 ''' <summary>
 ''' Saved filter for the extended address search, stored as one row of AdrSuchErweitertEingrenzungen
@@ -23,7 +23,7 @@ Public Class AdrEingrenzFilterErweitert
     ''' checked in GetSQLFelderSelect, so AnzahlDebitoren is selected unless the range is set to
     ''' exactly those bounds.
     ''' </summary>
-    Private m_UmsatzDatum As Belletra.Basis.Datentypen.DateRange = New Belletra.Basis.Datentypen.DateRange(Date.Today(), Date.Today())
+    Private m_UmsatzDatum As Quatero.Basis.Datentypen.DateRange = New Quatero.Basis.Datentypen.DateRange(Date.Today(), Date.Today())
     Private m_UmsatzDatumText As String = ""
     Private m_Umsatz_MitKasse As Boolean
     Private m_Umsatz_MitRechnung As Boolean
@@ -189,10 +189,10 @@ Public Class AdrEingrenzFilterErweitert
             FilterStringFilterKrit(4) = UtilString.NZ(tblTemp.Rows(0).Item("FilterFeldStr5"))
             FilterStringFilterKrit(5) = UtilString.NZ(tblTemp.Rows(0).Item("FilterFeldStr6"))
 
-            Dim osg As Basis.Datentypen.ObjectStringGenerator
+            Dim osg As Quatero.Basis.Datentypen.ObjectStringGenerator
             Dim ItemFilterFeld As AdrEingrenzFilterFeldEingrenzung
 
-            osg = New Basis.Datentypen.ObjectStringGenerator(GetType(AdrEingrenzFilterFeldEingrenzung))
+            osg = New Quatero.Basis.Datentypen.ObjectStringGenerator(GetType(AdrEingrenzFilterFeldEingrenzung))
 
             Dim i As Integer
             ' Slots are read in order and the first empty slot ends the list, so a gap hides all
@@ -210,7 +210,7 @@ Public Class AdrEingrenzFilterErweitert
             FilterSortierung2 = UtilString.NZ(tblTemp.Rows(0).Item("SortierOptionStr2"))
 
             Dim ItemSortierung As AdrEingrenzFilterSortierung
-            osg = New Basis.Datentypen.ObjectStringGenerator(GetType(AdrEingrenzFilterSortierung))
+            osg = New Quatero.Basis.Datentypen.ObjectStringGenerator(GetType(AdrEingrenzFilterSortierung))
             If Not UtilString.IsStringLeer(FilterSortierung1) Then
                 ItemSortierung = osg.GetObjectToString(FilterSortierung1)
                 m_SortierenFirstSortCrit = ItemSortierung
@@ -229,7 +229,7 @@ Public Class AdrEingrenzFilterErweitert
             m_Umsatz_MitLieferschein = UtilBool.NZ(tblTemp.Rows(0).Item("UmsatzMitLieferschein"))
             m_UmsatzDatumText = UtilString.NZ(tblTemp.Rows(0).Item("UmsatzDatumText"))
             ' Null dates fall back to today.
-            m_UmsatzDatum = New Belletra.Basis.Datentypen.DateRange(UtilDate.NZ(tblTemp.Rows(0).Item("UmsatzDatumVon"), Date.Today()), UtilDate.NZ(tblTemp.Rows(0).Item("UmsatzDatumBis"), Date.Today()))
+            m_UmsatzDatum = New Quatero.Basis.Datentypen.DateRange(UtilDate.NZ(tblTemp.Rows(0).Item("UmsatzDatumVon"), Date.Today()), UtilDate.NZ(tblTemp.Rows(0).Item("UmsatzDatumBis"), Date.Today()))
 
 
             FilterInteressen(0) = UtilString.NZ(tblTemp.Rows(0).Item("FilterInteresseStr1"))
@@ -237,7 +237,7 @@ Public Class AdrEingrenzFilterErweitert
             FilterInteressen(2) = UtilString.NZ(tblTemp.Rows(0).Item("FilterInteresseStr3"))
             FilterInteressen(3) = UtilString.NZ(tblTemp.Rows(0).Item("FilterInteresseStr4"))
 
-            osg = New Basis.Datentypen.ObjectStringGenerator(GetType(AdrEingrenzFilterInteresse))
+            osg = New Quatero.Basis.Datentypen.ObjectStringGenerator(GetType(AdrEingrenzFilterInteresse))
             For i = 0 To 3
                 If Not UtilString.IsStringLeer(FilterInteressen(i)) Then
                     Dim ItemInteresse As AdrEingrenzFilterInteresse = osg.GetObjectToString(FilterInteressen(i))
@@ -263,20 +263,20 @@ Public Class AdrEingrenzFilterErweitert
         Dim FilterInteressen() As String = {"", "", "", ""}
 
         Dim i As Integer = 0
-        Dim osg As New Basis.Datentypen.ObjectStringGenerator(GetType(AdrEingrenzFilterFeldEingrenzung))
+        Dim osg As New Quatero.Basis.Datentypen.ObjectStringGenerator(GetType(AdrEingrenzFilterFeldEingrenzung))
         ' More than six criteria overrun the six-slot array and throw IndexOutOfRangeException.
         For Each ItemKrit As AdrEingrenzFilterFeldEingrenzung In m_FilterFelder
             FilterStringFilterKrit(i) = osg.GetStringToObject(ItemKrit)
             i += 1
         Next
 
-        Dim osgSortierung As New Basis.Datentypen.ObjectStringGenerator(GetType(AdrEingrenzFilterSortierung))
+        Dim osgSortierung As New Quatero.Basis.Datentypen.ObjectStringGenerator(GetType(AdrEingrenzFilterSortierung))
         If m_SortierenFirstSortCrit IsNot Nothing Then FilterSortierung1 = osgSortierung.GetStringToObject(m_SortierenFirstSortCrit)
         If m_SortierenSecondSortCrit IsNot Nothing Then FilterSortierung2 = osgSortierung.GetStringToObject(m_SortierenSecondSortCrit)
 
 
         i = 0
-        Dim osgInteresse As New Basis.Datentypen.ObjectStringGenerator(GetType(AdrEingrenzFilterInteresse))
+        Dim osgInteresse As New Quatero.Basis.Datentypen.ObjectStringGenerator(GetType(AdrEingrenzFilterInteresse))
         ' More than four interests overrun the four-slot array the same way.
         For Each ItemInteresse As AdrEingrenzFilterInteresse In m_Interessen
             FilterInteressen(i) = osg.GetStringToObject(ItemInteresse)
@@ -284,7 +284,7 @@ Public Class AdrEingrenzFilterErweitert
         Next
 
         If m_ID <= 0 Then
-            Dim sqlSI As Basis.Datenbank.SqlShortInsert = New Basis.Datenbank.SqlShortInsert("AdrSuchErweitertEingrenzungen")
+            Dim sqlSI As Quatero.Basis.Datenbank.SqlShortInsert = New Quatero.Basis.Datenbank.SqlShortInsert("AdrSuchErweitertEingrenzungen")
             sqlSI.AddFeldWithValue("Global", m_GlobalFilter)
             ' RechnerId marks the rows of this computer; SetNewID looks the new row up by it.
             sqlSI.AddFeldWithValue("RechnerId", AdrConnect.SqlConnector.GetSqlComputerId())
@@ -318,7 +318,7 @@ Public Class AdrEingrenzFilterErweitert
             ' Must run after Execute so the new row is already there.
             SetNewID()
         Else
-            Dim sqlSU As Basis.Datenbank.SqlShortUpdate = New Basis.Datenbank.SqlShortUpdate("AdrSuchErweitertEingrenzungen", "ID=" & m_ID)
+            Dim sqlSU As Quatero.Basis.Datenbank.SqlShortUpdate = New Quatero.Basis.Datenbank.SqlShortUpdate("AdrSuchErweitertEingrenzungen", "ID=" & m_ID)
             sqlSU.AddFeldWithValue("Global", m_GlobalFilter)
             ' An update also rewrites RechnerId to the computer that saves.
             sqlSU.AddFeldWithValue("RechnerId", AdrConnect.SqlConnector.GetSqlComputerId())
@@ -485,11 +485,11 @@ Public Class AdrEingrenzFilterErweitert
         End Set
     End Property
 
-    Public Property UmsatzDatum As Belletra.Basis.Datentypen.DateRange
+    Public Property UmsatzDatum As Quatero.Basis.Datentypen.DateRange
         Get
             Return m_UmsatzDatum
         End Get
-        Set(value As Belletra.Basis.Datentypen.DateRange)
+        Set(value As Quatero.Basis.Datentypen.DateRange)
             m_UmsatzDatum = value
         End Set
     End Property

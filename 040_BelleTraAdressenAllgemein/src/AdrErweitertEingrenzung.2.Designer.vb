@@ -1,5 +1,5 @@
 Partial Class AdrErweitertEingrenzung
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
     Friend WithEvents TabFiltern As System.Windows.Forms.TabPage
@@ -7,49 +7,49 @@ Partial Class AdrErweitertEingrenzung
     Friend WithEvents TabUmsatz As System.Windows.Forms.TabPage
     Friend WithEvents TabInteressen As System.Windows.Forms.TabPage
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents cmbVergleich1 As Basis.Controls.BelletraComboBox
-    Friend WithEvents cmbFeld1 As Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbVergleich1 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbFeld1 As Quatero.Controls.EvrovanComboBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents cmbGruppe As Basis.Controls.BelletraComboBox
-    Friend WithEvents txtVergleichMit1 As Basis.Controls.BelletraTextBox
-    Friend WithEvents txtVergleichMit6 As Basis.Controls.BelletraTextBox
-    Friend WithEvents cmbVergleich6 As Basis.Controls.BelletraComboBox
-    Friend WithEvents cmbFeld6 As Basis.Controls.BelletraComboBox
-    Friend WithEvents txtVergleichMit5 As Basis.Controls.BelletraTextBox
-    Friend WithEvents cmbVergleich5 As Basis.Controls.BelletraComboBox
-    Friend WithEvents cmbFeld5 As Basis.Controls.BelletraComboBox
-    Friend WithEvents txtVergleichMit4 As Basis.Controls.BelletraTextBox
-    Friend WithEvents cmbVergleich4 As Basis.Controls.BelletraComboBox
-    Friend WithEvents cmbFeld4 As Basis.Controls.BelletraComboBox
-    Friend WithEvents txtVergleichMit3 As Basis.Controls.BelletraTextBox
-    Friend WithEvents cmbVergleich3 As Basis.Controls.BelletraComboBox
-    Friend WithEvents cmbFeld3 As Basis.Controls.BelletraComboBox
-    Friend WithEvents txtVergleichMit2 As Basis.Controls.BelletraTextBox
-    Friend WithEvents cmbVergleich2 As Basis.Controls.BelletraComboBox
-    Friend WithEvents cmbFeld2 As Basis.Controls.BelletraComboBox
-    Friend WithEvents cmbVerknüpf6 As Basis.Controls.BelletraComboBox
-    Friend WithEvents cmbVerknüpf5 As Basis.Controls.BelletraComboBox
-    Friend WithEvents cmbVerknüpf4 As Basis.Controls.BelletraComboBox
-    Friend WithEvents cmbVerknüpf3 As Basis.Controls.BelletraComboBox
-    Friend WithEvents cmbVerknüpf2 As Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbGruppe As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents txtVergleichMit1 As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtVergleichMit6 As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents cmbVergleich6 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbFeld6 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents txtVergleichMit5 As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents cmbVergleich5 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbFeld5 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents txtVergleichMit4 As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents cmbVergleich4 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbFeld4 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents txtVergleichMit3 As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents cmbVergleich3 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbFeld3 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents txtVergleichMit2 As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents cmbVergleich2 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbFeld2 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbVerknüpf6 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbVerknüpf5 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbVerknüpf4 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbVerknüpf3 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbVerknüpf2 As Quatero.Controls.EvrovanComboBox
     Friend WithEvents btnFunktion As System.Windows.Forms.Button
     Friend WithEvents btnAbbrechen As System.Windows.Forms.Button
-    Friend WithEvents cmbSortierenNachFeld As Basis.Controls.BelletraComboBox
-    Friend WithEvents grpSortierenNach As Basis.Controls.BelletraGroupBox
-    Friend WithEvents radSortNachAbsteigend As Basis.Controls.BelletraRadioButton
-    Friend WithEvents radSortNachAufsteigend As Basis.Controls.BelletraRadioButton
+    Friend WithEvents cmbSortierenNachFeld As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents grpSortierenNach As Quatero.Controls.EvrovanGroupBox
+    Friend WithEvents radSortNachAbsteigend As Quatero.Controls.EvrovanRadioButton
+    Friend WithEvents radSortNachAufsteigend As Quatero.Controls.EvrovanRadioButton
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents grpSortierenDannNach As Basis.Controls.BelletraGroupBox
-    Friend WithEvents radSortDannNachAbsteigend As Basis.Controls.BelletraRadioButton
-    Friend WithEvents radSortDannNachAufsteigend As Basis.Controls.BelletraRadioButton
-    Friend WithEvents cmbSortierenDannNach As Basis.Controls.BelletraComboBox
+    Friend WithEvents grpSortierenDannNach As Quatero.Controls.EvrovanGroupBox
+    Friend WithEvents radSortDannNachAbsteigend As Quatero.Controls.EvrovanRadioButton
+    Friend WithEvents radSortDannNachAufsteigend As Quatero.Controls.EvrovanRadioButton
+    Friend WithEvents cmbSortierenDannNach As Quatero.Controls.EvrovanComboBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label9 As System.Windows.Forms.Label
-    Friend WithEvents txtUmsatzNettoBis As Basis.Controls.BelletraTextBox
-    Friend WithEvents txtUmsatzNettoVon As Basis.Controls.BelletraTextBox
-    Friend WithEvents ctlEingRechDatum As Controls.ctlEingrenzDatumVonBis
-    Friend WithEvents dtpRechDatumBis As Controls.BelletraDateTimePicker
-    Friend WithEvents dtpRechDatumVon As Controls.BelletraDateTimePicker
+    Friend WithEvents txtUmsatzNettoBis As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtUmsatzNettoVon As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents ctlEingRechDatum As Quatero.Controls.ctlEingrenzDatumVonBis
+    Friend WithEvents dtpRechDatumBis As Quatero.Controls.EvrovanDateTimePicker
+    Friend WithEvents dtpRechDatumVon As Quatero.Controls.EvrovanDateTimePicker
     Friend WithEvents Label13 As System.Windows.Forms.Label
 End Class

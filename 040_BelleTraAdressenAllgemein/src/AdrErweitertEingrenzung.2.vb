@@ -1,5 +1,5 @@
 Partial Public Class AdrErweitertEingrenzung
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     Public Sub New(ByVal nAdrGrp As AdrGruppe)
         Me.New(nAdrGrp, Nothing)
@@ -81,7 +81,7 @@ Partial Public Class AdrErweitertEingrenzung
 
     Private Sub LoadVerknüpfCombo(ByVal cmb As System.Windows.Forms.ComboBox)
         ' The string holds value;display pairs: -1 "--" means no link, 0 is Und, 1 is Oder.
-        cmb.DataSource = Basis.Controls.ComboBoxWert.GetComboBoxDataTable("-1;--;0;Und;1;Oder")
+        cmb.DataSource = Quatero.Controls.ComboBoxWert.GetComboBoxDataTable("-1;--;0;Und;1;Oder")
         cmb.DisplayMember = "Display"
         cmb.ValueMember = "Value"
     End Sub
@@ -89,7 +89,7 @@ Partial Public Class AdrErweitertEingrenzung
     Private Sub LoadFeldCombo(ByVal cmb As System.Windows.Forms.ComboBox)
         ' With no group selected, NZ yields -1, and the generic names Userdef1 to Userdef12 are
         ' offered instead of the group's own labels.
-        Dim rVal As Integer = Basis.Datentypen.UtilInt.NZ(cmbGruppe.SelectedValue, -1)
+        Dim rVal As Integer = Quatero.Basis.Datentypen.UtilInt.NZ(cmbGruppe.SelectedValue, -1)
         Dim rSql As String = ""
         If rVal = -1 Then
             rSql = " SELECT 'Userdef1' As Feldname, 1 As UserDefNummer  " &
@@ -139,7 +139,7 @@ Partial Public Class AdrErweitertEingrenzung
         ' The string holds value;display pairs, with -1 as the blank "no comparison" entry. Value
         ' 6 is the range choice that goes with the von/bis text boxes hidden at the start of
         ' LoadFormular.
-        cmb.DataSource = Basis.Controls.ComboBoxWert.GetComboBoxDataTable("-1; ;0;gleich;1;ungleich;2;kleiner als;3;größer als;4;kleiner oder gleich;5;größer oder gleich;6;von... bis...;7;leer;8;nicht leer")
+        cmb.DataSource = Quatero.Controls.ComboBoxWert.GetComboBoxDataTable("-1; ;0;gleich;1;ungleich;2;kleiner als;3;größer als;4;kleiner oder gleich;5;größer oder gleich;6;von... bis...;7;leer;8;nicht leer")
         cmb.DisplayMember = "Display"
         cmb.ValueMember = "Value"
     End Sub

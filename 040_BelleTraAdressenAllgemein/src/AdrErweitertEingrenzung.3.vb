@@ -1,13 +1,13 @@
 Imports BelleTra.Adressen.Controls
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.Datentypen
-Imports BelleTra.Basis.Controls
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Controls
 Imports BelleTra.Adressen.Adr.I
 Imports BelleTra.Adressen.Adr
 Imports BelleTra.Adressen.Adr.Concrete
 
 Partial Public Class AdrErweitertEingrenzung
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     ''' <summary>
     ''' The combo shows Bezeichnung and returns InteressenID for the current address group.
@@ -310,8 +310,8 @@ Partial Public Class AdrErweitertEingrenzung
                 cmbSortierenDannNach.SelectedValue = m_ErweitertFilter.SortierenSecondSortCrit.SortiertNach
                 grpSortierenDannNach.SetSelectedValue(m_ErweitertFilter.SortierenSecondSortCrit.SortierRichtung)
             End If
-            txtUmsatzNettoVon.BelletraText = UtilDouble.NZ(m_ErweitertFilter.UmsatzNettoVon)
-            txtUmsatzNettoBis.BelletraText = UtilDouble.NZ(m_ErweitertFilter.UmsatzNettoBis)
+            txtUmsatzNettoVon.EvrovanText = UtilDouble.NZ(m_ErweitertFilter.UmsatzNettoVon)
+            txtUmsatzNettoBis.EvrovanText = UtilDouble.NZ(m_ErweitertFilter.UmsatzNettoBis)
             check_KasseUmsatz.Checked = UtilBool.NZ(m_ErweitertFilter.UmsatzMitKasse)
             check_RGUmsatz.Checked = UtilBool.NZ(m_ErweitertFilter.UmsatzMitRechnung)
             check_LSUmsatz.Checked = UtilBool.NZ(m_ErweitertFilter.UmsatzMitLieferschein)

@@ -1,13 +1,13 @@
 Imports Belletra.Basis.Common
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 Imports Belletra.Basis.BCL
 Imports Belletra.Basis.Enums
 Imports Belletra.Basis.DB
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Forms
 Imports BelleTra.Basis.UI
 
 Partial Public Class AdrErweitertEingrenzung
-    Inherits BelletraForm
+    Inherits EvrovanForm
 
     ''' <summary>
     ''' Builds the condition for one filter row by finding its controls by name plus row number, so
@@ -94,7 +94,7 @@ Partial Public Class AdrErweitertEingrenzung
     End Sub
 
     Private Sub btnNeu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNeu.Click
-        Dim txt As String = BelletraEingabeBox.Show("Bezeichnung", "Eingabefenster", "")
+        Dim txt As String = EvrovanEingabeBox.Show("Bezeichnung", "Eingabefenster", "")
         ' An empty or cancelled name input creates nothing.
         If Not UtilString.IsStringLeer(txt) Then
             m_ErweitertFilter = New AdrEingrenzFilterErweitert
@@ -112,13 +112,13 @@ Partial Public Class AdrErweitertEingrenzung
     Private Sub btnLoeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoeschen.Click
         ' Without a current filter there is nothing to delete, and no prompt appears.
         If Not m_ErweitertFilter Is Nothing Then
-            If BelletraMsgBox.Show("Eingrenzung wirklich löschen?", _
-                                  BelletraMsgBoxStyle.YesNo + BelletraMsgBoxStyle.Exclamation + BelletraMsgBoxStyle.DefaultButton2, _
+            If EvrovanMsgBox.Show("Eingrenzung wirklich löschen?", _
+                                  EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.PictureExclamation + EvrovanMsgBoxStyle.DefaultButtonNo, _
                                   "Löschen", _
                                   "Nicht löschen", _
                                   "AdressSuchErweitert", _
                                   "EingrenzLöschen", _
-                                  "Hinweis") = BelletraMsgBoxResult.Yes Then
+                                  "Hinweis") = EvrovanMsgBoxResult.EvrovanYes Then
                 m_ErweitertFilter.Löschen()
                 LoadEingrenzungenAuswahlCombo()
                 ' Setting the value in code does not raise SelectionChangeCommitted, so
@@ -133,7 +133,7 @@ Partial Public Class AdrErweitertEingrenzung
         ' name prompt below still leaves them in the object, just unsaved.
         ControlsToFilter()
         If UtilString.IsStringLeer(m_ErweitertFilter.Bezeichnung) Then
-            Dim txt As String = BelletraEingabeBox.Show("Bezeichnung", "Eingabefenster", "")
+            Dim txt As String = EvrovanEingabeBox.Show("Bezeichnung", "Eingabefenster", "")
             If Not UtilString.IsStringLeer(txt) Then
                 m_ErweitertFilter.Bezeichnung = txt
             Else
@@ -205,8 +205,8 @@ Partial Public Class AdrErweitertEingrenzung
         cmbSortierenNachFeld.SelectedValue = ""
         cmbSortierenDannNach.SelectedValue = ""
 
-        txtUmsatzNettoVon.BelletraText = 0
-        txtUmsatzNettoBis.BelletraText = 0
+        txtUmsatzNettoVon.EvrovanText = 0
+        txtUmsatzNettoBis.EvrovanText = 0
 
         ' The date range is cleared by dropping the preset selection and setting both pickers to
         ' today, disabled.

@@ -1,5 +1,5 @@
 Partial Class AdrErweitertEingrenzung
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
     'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
@@ -15,94 +15,94 @@ Partial Class AdrErweitertEingrenzung
         Me.chkMarkiert3 = New System.Windows.Forms.CheckBox()
         Me.chkMarkiert2 = New System.Windows.Forms.CheckBox()
         Me.chkMarkiert1 = New System.Windows.Forms.CheckBox()
-        Me.cmbVerknüpf1 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbVerknüpf1 = New Quatero.Controls.EvrovanComboBox()
         Me.lblVergleichStrich6 = New System.Windows.Forms.Label()
-        Me.txtVergleichBis6 = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtVergleichVon6 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtVergleichBis6 = New Quatero.Controls.EvrovanTextBox()
+        Me.txtVergleichVon6 = New Quatero.Controls.EvrovanTextBox()
         Me.lblVergleichStrich5 = New System.Windows.Forms.Label()
-        Me.txtVergleichBis5 = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtVergleichVon5 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtVergleichBis5 = New Quatero.Controls.EvrovanTextBox()
+        Me.txtVergleichVon5 = New Quatero.Controls.EvrovanTextBox()
         Me.lblVergleichStrich4 = New System.Windows.Forms.Label()
-        Me.txtVergleichBis4 = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtVergleichVon4 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtVergleichBis4 = New Quatero.Controls.EvrovanTextBox()
+        Me.txtVergleichVon4 = New Quatero.Controls.EvrovanTextBox()
         Me.lblVergleichStrich3 = New System.Windows.Forms.Label()
-        Me.txtVergleichBis3 = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtVergleichVon3 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtVergleichBis3 = New Quatero.Controls.EvrovanTextBox()
+        Me.txtVergleichVon3 = New Quatero.Controls.EvrovanTextBox()
         Me.lblVergleichStrich2 = New System.Windows.Forms.Label()
-        Me.txtVergleichBis2 = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtVergleichVon2 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtVergleichBis2 = New Quatero.Controls.EvrovanTextBox()
+        Me.txtVergleichVon2 = New Quatero.Controls.EvrovanTextBox()
         Me.lblVergleichStrich1 = New System.Windows.Forms.Label()
-        Me.txtVergleichBis1 = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtVergleichVon1 = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.cmbVerknüpf6 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.cmbVerknüpf5 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.cmbVerknüpf4 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.cmbVerknüpf3 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.cmbVerknüpf2 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.txtVergleichMit6 = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.cmbVergleich6 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.cmbFeld6 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.txtVergleichMit5 = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.cmbVergleich5 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.cmbFeld5 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.txtVergleichMit4 = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.cmbVergleich4 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.cmbFeld4 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.txtVergleichMit3 = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.cmbVergleich3 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.cmbFeld3 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.txtVergleichMit2 = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.cmbVergleich2 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.cmbFeld2 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.txtVergleichMit1 = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.cmbVergleich1 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.cmbFeld1 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.txtVergleichBis1 = New Quatero.Controls.EvrovanTextBox()
+        Me.txtVergleichVon1 = New Quatero.Controls.EvrovanTextBox()
+        Me.cmbVerknüpf6 = New Quatero.Controls.EvrovanComboBox()
+        Me.cmbVerknüpf5 = New Quatero.Controls.EvrovanComboBox()
+        Me.cmbVerknüpf4 = New Quatero.Controls.EvrovanComboBox()
+        Me.cmbVerknüpf3 = New Quatero.Controls.EvrovanComboBox()
+        Me.cmbVerknüpf2 = New Quatero.Controls.EvrovanComboBox()
+        Me.txtVergleichMit6 = New Quatero.Controls.EvrovanTextBox()
+        Me.cmbVergleich6 = New Quatero.Controls.EvrovanComboBox()
+        Me.cmbFeld6 = New Quatero.Controls.EvrovanComboBox()
+        Me.txtVergleichMit5 = New Quatero.Controls.EvrovanTextBox()
+        Me.cmbVergleich5 = New Quatero.Controls.EvrovanComboBox()
+        Me.cmbFeld5 = New Quatero.Controls.EvrovanComboBox()
+        Me.txtVergleichMit4 = New Quatero.Controls.EvrovanTextBox()
+        Me.cmbVergleich4 = New Quatero.Controls.EvrovanComboBox()
+        Me.cmbFeld4 = New Quatero.Controls.EvrovanComboBox()
+        Me.txtVergleichMit3 = New Quatero.Controls.EvrovanTextBox()
+        Me.cmbVergleich3 = New Quatero.Controls.EvrovanComboBox()
+        Me.cmbFeld3 = New Quatero.Controls.EvrovanComboBox()
+        Me.txtVergleichMit2 = New Quatero.Controls.EvrovanTextBox()
+        Me.cmbVergleich2 = New Quatero.Controls.EvrovanComboBox()
+        Me.cmbFeld2 = New Quatero.Controls.EvrovanComboBox()
+        Me.txtVergleichMit1 = New Quatero.Controls.EvrovanTextBox()
+        Me.cmbVergleich1 = New Quatero.Controls.EvrovanComboBox()
+        Me.cmbFeld1 = New Quatero.Controls.EvrovanComboBox()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.cmbGruppe = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbGruppe = New Quatero.Controls.EvrovanComboBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.TabSortieren = New System.Windows.Forms.TabPage()
-        Me.grpSortierenDannNach = New Belletra.Basis.Controls.BelletraGroupBox()
-        Me.radSortDannNachAbsteigend = New Belletra.Basis.Controls.BelletraRadioButton()
-        Me.radSortDannNachAufsteigend = New Belletra.Basis.Controls.BelletraRadioButton()
-        Me.cmbSortierenDannNach = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.grpSortierenDannNach = New Quatero.Controls.EvrovanGroupBox()
+        Me.radSortDannNachAbsteigend = New Quatero.Controls.EvrovanRadioButton()
+        Me.radSortDannNachAufsteigend = New Quatero.Controls.EvrovanRadioButton()
+        Me.cmbSortierenDannNach = New Quatero.Controls.EvrovanComboBox()
         Me.Label5 = New System.Windows.Forms.Label()
-        Me.grpSortierenNach = New Belletra.Basis.Controls.BelletraGroupBox()
-        Me.radSortNachAbsteigend = New Belletra.Basis.Controls.BelletraRadioButton()
-        Me.radSortNachAufsteigend = New Belletra.Basis.Controls.BelletraRadioButton()
-        Me.cmbSortierenNachFeld = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.grpSortierenNach = New Quatero.Controls.EvrovanGroupBox()
+        Me.radSortNachAbsteigend = New Quatero.Controls.EvrovanRadioButton()
+        Me.radSortNachAufsteigend = New Quatero.Controls.EvrovanRadioButton()
+        Me.cmbSortierenNachFeld = New Quatero.Controls.EvrovanComboBox()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.TabUmsatz = New System.Windows.Forms.TabPage()
         Me.check_LSUmsatz = New System.Windows.Forms.CheckBox()
         Me.check_RGUmsatz = New System.Windows.Forms.CheckBox()
         Me.check_KasseUmsatz = New System.Windows.Forms.CheckBox()
-        Me.BelletraGroupBox2 = New Belletra.Basis.Controls.BelletraGroupBox()
-        Me.ctlEingRechDatum = New Belletra.Controls.ctlEingrenzDatumVonBis()
-        Me.dtpRechDatumBis = New Belletra.Controls.BelletraDateTimePicker()
-        Me.dtpRechDatumVon = New Belletra.Controls.BelletraDateTimePicker()
+        Me.BelletraGroupBox2 = New Quatero.Controls.EvrovanGroupBox()
+        Me.ctlEingRechDatum = New Quatero.Controls.ctlEingrenzDatumVonBis()
+        Me.dtpRechDatumBis = New Quatero.Controls.EvrovanDateTimePicker()
+        Me.dtpRechDatumVon = New Quatero.Controls.EvrovanDateTimePicker()
         Me.Label13 = New System.Windows.Forms.Label()
-        Me.BelletraGroupBox1 = New Belletra.Basis.Controls.BelletraGroupBox()
-        Me.txtUmsatzNettoVon = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtUmsatzNettoBis = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.BelletraGroupBox1 = New Quatero.Controls.EvrovanGroupBox()
+        Me.txtUmsatzNettoVon = New Quatero.Controls.EvrovanTextBox()
+        Me.txtUmsatzNettoBis = New Quatero.Controls.EvrovanTextBox()
         Me.Label9 = New System.Windows.Forms.Label()
         Me.TabInteressen = New System.Windows.Forms.TabPage()
-        Me.grpInteressen = New Belletra.Basis.Controls.BelletraGroupBox()
-        Me.cmbInteresseVerknpf1 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.cmbInteresseVerknpf4 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.cmbInteresse4 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.cmbInteresseVerknpf3 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.cmbInteresseVerknpf2 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.cmbInteresse3 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.cmbInteresse2 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.cmbInteresse1 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.grpInteressen = New Quatero.Controls.EvrovanGroupBox()
+        Me.cmbInteresseVerknpf1 = New Quatero.Controls.EvrovanComboBox()
+        Me.cmbInteresseVerknpf4 = New Quatero.Controls.EvrovanComboBox()
+        Me.cmbInteresse4 = New Quatero.Controls.EvrovanComboBox()
+        Me.cmbInteresseVerknpf3 = New Quatero.Controls.EvrovanComboBox()
+        Me.cmbInteresseVerknpf2 = New Quatero.Controls.EvrovanComboBox()
+        Me.cmbInteresse3 = New Quatero.Controls.EvrovanComboBox()
+        Me.cmbInteresse2 = New Quatero.Controls.EvrovanComboBox()
+        Me.cmbInteresse1 = New Quatero.Controls.EvrovanComboBox()
         Me.chkGlobal = New System.Windows.Forms.CheckBox()
         Me.btnFunktion = New System.Windows.Forms.Button()
         Me.btnAbbrechen = New System.Windows.Forms.Button()
         Me.btnZurücksetzen = New System.Windows.Forms.Button()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.btnSpeichern = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnLoeschen = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnNeu = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnSpeichern = New Quatero.Controls.EvrovanButton()
+        Me.btnLoeschen = New Quatero.Controls.EvrovanButton()
+        Me.btnNeu = New Quatero.Controls.EvrovanButton()
         Me.cmbAuswahl = New System.Windows.Forms.ComboBox()
         Me.TabControl1.SuspendLayout()
         Me.TabFiltern.SuspendLayout()
@@ -294,16 +294,16 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichBis6.Size = New System.Drawing.Size(63, 20)
         Me.txtVergleichBis6.TabIndex = 43
         Me.txtVergleichBis6.Tag = "VergleichVonBis"
-        Me.txtVergleichBis6.BelletraDataBoundProzentBox = False
-        Me.txtVergleichBis6.BelletraFormatEnabled = False
-        Me.txtVergleichBis6.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichBis6.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
-        Me.txtVergleichBis6.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichBis6.BelletraOnFocusTextSelected = False
-        Me.txtVergleichBis6.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichBis6.BelletraProzentText = "0,00000"
-        Me.txtVergleichBis6.BelletraSetDefaultValue = True
-        Me.txtVergleichBis6.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichBis6.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichBis6.EvrovanFormatEnabled = False
+        Me.txtVergleichBis6.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichBis6.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtVergleichBis6.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichBis6.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichBis6.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichBis6.EvrovanProzentText = "0,00000"
+        Me.txtVergleichBis6.EvrovanSetDefaultValue = True
+        Me.txtVergleichBis6.EvrovanWinContextMenuEnabled = True
         Me.txtVergleichBis6.Visible = False
         '
         'txtVergleichVon6
@@ -313,16 +313,16 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichVon6.Size = New System.Drawing.Size(63, 20)
         Me.txtVergleichVon6.TabIndex = 42
         Me.txtVergleichVon6.Tag = "VergleichVonBis"
-        Me.txtVergleichVon6.BelletraDataBoundProzentBox = False
-        Me.txtVergleichVon6.BelletraFormatEnabled = False
-        Me.txtVergleichVon6.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichVon6.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
-        Me.txtVergleichVon6.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichVon6.BelletraOnFocusTextSelected = False
-        Me.txtVergleichVon6.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichVon6.BelletraProzentText = "0,00000"
-        Me.txtVergleichVon6.BelletraSetDefaultValue = True
-        Me.txtVergleichVon6.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichVon6.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichVon6.EvrovanFormatEnabled = False
+        Me.txtVergleichVon6.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichVon6.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtVergleichVon6.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichVon6.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichVon6.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichVon6.EvrovanProzentText = "0,00000"
+        Me.txtVergleichVon6.EvrovanSetDefaultValue = True
+        Me.txtVergleichVon6.EvrovanWinContextMenuEnabled = True
         Me.txtVergleichVon6.Visible = False
         '
         'lblVergleichStrich5
@@ -342,16 +342,16 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichBis5.Size = New System.Drawing.Size(63, 20)
         Me.txtVergleichBis5.TabIndex = 40
         Me.txtVergleichBis5.Tag = "VergleichVonBis"
-        Me.txtVergleichBis5.BelletraDataBoundProzentBox = False
-        Me.txtVergleichBis5.BelletraFormatEnabled = False
-        Me.txtVergleichBis5.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichBis5.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
-        Me.txtVergleichBis5.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichBis5.BelletraOnFocusTextSelected = False
-        Me.txtVergleichBis5.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichBis5.BelletraProzentText = "0,00000"
-        Me.txtVergleichBis5.BelletraSetDefaultValue = True
-        Me.txtVergleichBis5.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichBis5.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichBis5.EvrovanFormatEnabled = False
+        Me.txtVergleichBis5.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichBis5.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtVergleichBis5.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichBis5.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichBis5.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichBis5.EvrovanProzentText = "0,00000"
+        Me.txtVergleichBis5.EvrovanSetDefaultValue = True
+        Me.txtVergleichBis5.EvrovanWinContextMenuEnabled = True
         Me.txtVergleichBis5.Visible = False
         '
         'txtVergleichVon5
@@ -361,16 +361,16 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichVon5.Size = New System.Drawing.Size(63, 20)
         Me.txtVergleichVon5.TabIndex = 39
         Me.txtVergleichVon5.Tag = "VergleichVonBis"
-        Me.txtVergleichVon5.BelletraDataBoundProzentBox = False
-        Me.txtVergleichVon5.BelletraFormatEnabled = False
-        Me.txtVergleichVon5.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichVon5.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
-        Me.txtVergleichVon5.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichVon5.BelletraOnFocusTextSelected = False
-        Me.txtVergleichVon5.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichVon5.BelletraProzentText = "0,00000"
-        Me.txtVergleichVon5.BelletraSetDefaultValue = True
-        Me.txtVergleichVon5.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichVon5.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichVon5.EvrovanFormatEnabled = False
+        Me.txtVergleichVon5.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichVon5.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtVergleichVon5.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichVon5.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichVon5.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichVon5.EvrovanProzentText = "0,00000"
+        Me.txtVergleichVon5.EvrovanSetDefaultValue = True
+        Me.txtVergleichVon5.EvrovanWinContextMenuEnabled = True
         Me.txtVergleichVon5.Visible = False
         '
         'lblVergleichStrich4
@@ -390,16 +390,16 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichBis4.Size = New System.Drawing.Size(63, 20)
         Me.txtVergleichBis4.TabIndex = 37
         Me.txtVergleichBis4.Tag = "VergleichVonBis"
-        Me.txtVergleichBis4.BelletraDataBoundProzentBox = False
-        Me.txtVergleichBis4.BelletraFormatEnabled = False
-        Me.txtVergleichBis4.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichBis4.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
-        Me.txtVergleichBis4.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichBis4.BelletraOnFocusTextSelected = False
-        Me.txtVergleichBis4.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichBis4.BelletraProzentText = "0,00000"
-        Me.txtVergleichBis4.BelletraSetDefaultValue = True
-        Me.txtVergleichBis4.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichBis4.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichBis4.EvrovanFormatEnabled = False
+        Me.txtVergleichBis4.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichBis4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtVergleichBis4.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichBis4.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichBis4.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichBis4.EvrovanProzentText = "0,00000"
+        Me.txtVergleichBis4.EvrovanSetDefaultValue = True
+        Me.txtVergleichBis4.EvrovanWinContextMenuEnabled = True
         Me.txtVergleichBis4.Visible = False
         '
         'txtVergleichVon4
@@ -409,16 +409,16 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichVon4.Size = New System.Drawing.Size(63, 20)
         Me.txtVergleichVon4.TabIndex = 36
         Me.txtVergleichVon4.Tag = "VergleichVonBis"
-        Me.txtVergleichVon4.BelletraDataBoundProzentBox = False
-        Me.txtVergleichVon4.BelletraFormatEnabled = False
-        Me.txtVergleichVon4.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichVon4.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
-        Me.txtVergleichVon4.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichVon4.BelletraOnFocusTextSelected = False
-        Me.txtVergleichVon4.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichVon4.BelletraProzentText = "0,00000"
-        Me.txtVergleichVon4.BelletraSetDefaultValue = True
-        Me.txtVergleichVon4.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichVon4.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichVon4.EvrovanFormatEnabled = False
+        Me.txtVergleichVon4.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichVon4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtVergleichVon4.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichVon4.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichVon4.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichVon4.EvrovanProzentText = "0,00000"
+        Me.txtVergleichVon4.EvrovanSetDefaultValue = True
+        Me.txtVergleichVon4.EvrovanWinContextMenuEnabled = True
         Me.txtVergleichVon4.Visible = False
         '
         'lblVergleichStrich3
@@ -438,16 +438,16 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichBis3.Size = New System.Drawing.Size(63, 20)
         Me.txtVergleichBis3.TabIndex = 34
         Me.txtVergleichBis3.Tag = "VergleichVonBis"
-        Me.txtVergleichBis3.BelletraDataBoundProzentBox = False
-        Me.txtVergleichBis3.BelletraFormatEnabled = False
-        Me.txtVergleichBis3.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichBis3.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
-        Me.txtVergleichBis3.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichBis3.BelletraOnFocusTextSelected = False
-        Me.txtVergleichBis3.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichBis3.BelletraProzentText = "0,00000"
-        Me.txtVergleichBis3.BelletraSetDefaultValue = True
-        Me.txtVergleichBis3.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichBis3.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichBis3.EvrovanFormatEnabled = False
+        Me.txtVergleichBis3.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichBis3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtVergleichBis3.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichBis3.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichBis3.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichBis3.EvrovanProzentText = "0,00000"
+        Me.txtVergleichBis3.EvrovanSetDefaultValue = True
+        Me.txtVergleichBis3.EvrovanWinContextMenuEnabled = True
         Me.txtVergleichBis3.Visible = False
         '
         'txtVergleichVon3
@@ -457,16 +457,16 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichVon3.Size = New System.Drawing.Size(63, 20)
         Me.txtVergleichVon3.TabIndex = 33
         Me.txtVergleichVon3.Tag = "VergleichVonBis"
-        Me.txtVergleichVon3.BelletraDataBoundProzentBox = False
-        Me.txtVergleichVon3.BelletraFormatEnabled = False
-        Me.txtVergleichVon3.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichVon3.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
-        Me.txtVergleichVon3.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichVon3.BelletraOnFocusTextSelected = False
-        Me.txtVergleichVon3.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichVon3.BelletraProzentText = "0,00000"
-        Me.txtVergleichVon3.BelletraSetDefaultValue = True
-        Me.txtVergleichVon3.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichVon3.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichVon3.EvrovanFormatEnabled = False
+        Me.txtVergleichVon3.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichVon3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtVergleichVon3.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichVon3.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichVon3.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichVon3.EvrovanProzentText = "0,00000"
+        Me.txtVergleichVon3.EvrovanSetDefaultValue = True
+        Me.txtVergleichVon3.EvrovanWinContextMenuEnabled = True
         Me.txtVergleichVon3.Visible = False
         '
         'lblVergleichStrich2
@@ -486,16 +486,16 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichBis2.Size = New System.Drawing.Size(63, 20)
         Me.txtVergleichBis2.TabIndex = 31
         Me.txtVergleichBis2.Tag = "VergleichVonBis"
-        Me.txtVergleichBis2.BelletraDataBoundProzentBox = False
-        Me.txtVergleichBis2.BelletraFormatEnabled = False
-        Me.txtVergleichBis2.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichBis2.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
-        Me.txtVergleichBis2.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichBis2.BelletraOnFocusTextSelected = False
-        Me.txtVergleichBis2.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichBis2.BelletraProzentText = "0,00000"
-        Me.txtVergleichBis2.BelletraSetDefaultValue = True
-        Me.txtVergleichBis2.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichBis2.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichBis2.EvrovanFormatEnabled = False
+        Me.txtVergleichBis2.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichBis2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtVergleichBis2.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichBis2.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichBis2.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichBis2.EvrovanProzentText = "0,00000"
+        Me.txtVergleichBis2.EvrovanSetDefaultValue = True
+        Me.txtVergleichBis2.EvrovanWinContextMenuEnabled = True
         Me.txtVergleichBis2.Visible = False
         '
         'txtVergleichVon2
@@ -505,16 +505,16 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichVon2.Size = New System.Drawing.Size(63, 20)
         Me.txtVergleichVon2.TabIndex = 30
         Me.txtVergleichVon2.Tag = "VergleichVonBis"
-        Me.txtVergleichVon2.BelletraDataBoundProzentBox = False
-        Me.txtVergleichVon2.BelletraFormatEnabled = False
-        Me.txtVergleichVon2.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichVon2.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
-        Me.txtVergleichVon2.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichVon2.BelletraOnFocusTextSelected = False
-        Me.txtVergleichVon2.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichVon2.BelletraProzentText = "0,00000"
-        Me.txtVergleichVon2.BelletraSetDefaultValue = True
-        Me.txtVergleichVon2.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichVon2.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichVon2.EvrovanFormatEnabled = False
+        Me.txtVergleichVon2.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichVon2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtVergleichVon2.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichVon2.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichVon2.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichVon2.EvrovanProzentText = "0,00000"
+        Me.txtVergleichVon2.EvrovanSetDefaultValue = True
+        Me.txtVergleichVon2.EvrovanWinContextMenuEnabled = True
         Me.txtVergleichVon2.Visible = False
         '
         'lblVergleichStrich1
@@ -534,16 +534,16 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichBis1.Size = New System.Drawing.Size(63, 20)
         Me.txtVergleichBis1.TabIndex = 28
         Me.txtVergleichBis1.Tag = "VergleichVonBis"
-        Me.txtVergleichBis1.BelletraDataBoundProzentBox = False
-        Me.txtVergleichBis1.BelletraFormatEnabled = False
-        Me.txtVergleichBis1.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichBis1.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
-        Me.txtVergleichBis1.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichBis1.BelletraOnFocusTextSelected = False
-        Me.txtVergleichBis1.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichBis1.BelletraProzentText = "0,00000"
-        Me.txtVergleichBis1.BelletraSetDefaultValue = True
-        Me.txtVergleichBis1.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichBis1.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichBis1.EvrovanFormatEnabled = False
+        Me.txtVergleichBis1.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichBis1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtVergleichBis1.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichBis1.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichBis1.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichBis1.EvrovanProzentText = "0,00000"
+        Me.txtVergleichBis1.EvrovanSetDefaultValue = True
+        Me.txtVergleichBis1.EvrovanWinContextMenuEnabled = True
         Me.txtVergleichBis1.Visible = False
         '
         'txtVergleichVon1
@@ -553,16 +553,16 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichVon1.Size = New System.Drawing.Size(63, 20)
         Me.txtVergleichVon1.TabIndex = 27
         Me.txtVergleichVon1.Tag = "VergleichVonBis"
-        Me.txtVergleichVon1.BelletraDataBoundProzentBox = False
-        Me.txtVergleichVon1.BelletraFormatEnabled = False
-        Me.txtVergleichVon1.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichVon1.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
-        Me.txtVergleichVon1.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichVon1.BelletraOnFocusTextSelected = False
-        Me.txtVergleichVon1.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichVon1.BelletraProzentText = "0,00000"
-        Me.txtVergleichVon1.BelletraSetDefaultValue = True
-        Me.txtVergleichVon1.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichVon1.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichVon1.EvrovanFormatEnabled = False
+        Me.txtVergleichVon1.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichVon1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtVergleichVon1.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichVon1.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichVon1.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichVon1.EvrovanProzentText = "0,00000"
+        Me.txtVergleichVon1.EvrovanSetDefaultValue = True
+        Me.txtVergleichVon1.EvrovanWinContextMenuEnabled = True
         Me.txtVergleichVon1.Visible = False
         '
         'cmbVerknüpf6
@@ -617,16 +617,16 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichMit6.Size = New System.Drawing.Size(135, 20)
         Me.txtVergleichMit6.TabIndex = 21
         Me.txtVergleichMit6.Tag = "VergleichStandard"
-        Me.txtVergleichMit6.BelletraDataBoundProzentBox = False
-        Me.txtVergleichMit6.BelletraFormatEnabled = False
-        Me.txtVergleichMit6.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichMit6.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
-        Me.txtVergleichMit6.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichMit6.BelletraOnFocusTextSelected = False
-        Me.txtVergleichMit6.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichMit6.BelletraProzentText = "0,00000"
-        Me.txtVergleichMit6.BelletraSetDefaultValue = True
-        Me.txtVergleichMit6.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichMit6.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichMit6.EvrovanFormatEnabled = False
+        Me.txtVergleichMit6.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichMit6.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtVergleichMit6.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichMit6.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichMit6.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichMit6.EvrovanProzentText = "0,00000"
+        Me.txtVergleichMit6.EvrovanSetDefaultValue = True
+        Me.txtVergleichMit6.EvrovanWinContextMenuEnabled = True
         '
         'cmbVergleich6
         '
@@ -653,16 +653,16 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichMit5.Size = New System.Drawing.Size(135, 20)
         Me.txtVergleichMit5.TabIndex = 18
         Me.txtVergleichMit5.Tag = "VergleichStandard"
-        Me.txtVergleichMit5.BelletraDataBoundProzentBox = False
-        Me.txtVergleichMit5.BelletraFormatEnabled = False
-        Me.txtVergleichMit5.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichMit5.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
-        Me.txtVergleichMit5.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichMit5.BelletraOnFocusTextSelected = False
-        Me.txtVergleichMit5.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichMit5.BelletraProzentText = "0,00000"
-        Me.txtVergleichMit5.BelletraSetDefaultValue = True
-        Me.txtVergleichMit5.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichMit5.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichMit5.EvrovanFormatEnabled = False
+        Me.txtVergleichMit5.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichMit5.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtVergleichMit5.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichMit5.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichMit5.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichMit5.EvrovanProzentText = "0,00000"
+        Me.txtVergleichMit5.EvrovanSetDefaultValue = True
+        Me.txtVergleichMit5.EvrovanWinContextMenuEnabled = True
         '
         'cmbVergleich5
         '
@@ -689,16 +689,16 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichMit4.Size = New System.Drawing.Size(135, 20)
         Me.txtVergleichMit4.TabIndex = 15
         Me.txtVergleichMit4.Tag = "VergleichStandard"
-        Me.txtVergleichMit4.BelletraDataBoundProzentBox = False
-        Me.txtVergleichMit4.BelletraFormatEnabled = False
-        Me.txtVergleichMit4.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichMit4.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
-        Me.txtVergleichMit4.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichMit4.BelletraOnFocusTextSelected = False
-        Me.txtVergleichMit4.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichMit4.BelletraProzentText = "0,00000"
-        Me.txtVergleichMit4.BelletraSetDefaultValue = True
-        Me.txtVergleichMit4.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichMit4.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichMit4.EvrovanFormatEnabled = False
+        Me.txtVergleichMit4.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichMit4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtVergleichMit4.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichMit4.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichMit4.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichMit4.EvrovanProzentText = "0,00000"
+        Me.txtVergleichMit4.EvrovanSetDefaultValue = True
+        Me.txtVergleichMit4.EvrovanWinContextMenuEnabled = True
         '
         'cmbVergleich4
         '
@@ -725,16 +725,16 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichMit3.Size = New System.Drawing.Size(135, 20)
         Me.txtVergleichMit3.TabIndex = 12
         Me.txtVergleichMit3.Tag = "VergleichStandard"
-        Me.txtVergleichMit3.BelletraDataBoundProzentBox = False
-        Me.txtVergleichMit3.BelletraFormatEnabled = False
-        Me.txtVergleichMit3.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichMit3.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
-        Me.txtVergleichMit3.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichMit3.BelletraOnFocusTextSelected = False
-        Me.txtVergleichMit3.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichMit3.BelletraProzentText = "0,00000"
-        Me.txtVergleichMit3.BelletraSetDefaultValue = True
-        Me.txtVergleichMit3.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichMit3.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichMit3.EvrovanFormatEnabled = False
+        Me.txtVergleichMit3.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichMit3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtVergleichMit3.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichMit3.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichMit3.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichMit3.EvrovanProzentText = "0,00000"
+        Me.txtVergleichMit3.EvrovanSetDefaultValue = True
+        Me.txtVergleichMit3.EvrovanWinContextMenuEnabled = True
         '
         'cmbVergleich3
         '
@@ -761,16 +761,16 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichMit2.Size = New System.Drawing.Size(135, 20)
         Me.txtVergleichMit2.TabIndex = 9
         Me.txtVergleichMit2.Tag = "VergleichStandard"
-        Me.txtVergleichMit2.BelletraDataBoundProzentBox = False
-        Me.txtVergleichMit2.BelletraFormatEnabled = False
-        Me.txtVergleichMit2.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichMit2.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
-        Me.txtVergleichMit2.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichMit2.BelletraOnFocusTextSelected = False
-        Me.txtVergleichMit2.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichMit2.BelletraProzentText = "0,00000"
-        Me.txtVergleichMit2.BelletraSetDefaultValue = True
-        Me.txtVergleichMit2.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichMit2.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichMit2.EvrovanFormatEnabled = False
+        Me.txtVergleichMit2.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichMit2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtVergleichMit2.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichMit2.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichMit2.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichMit2.EvrovanProzentText = "0,00000"
+        Me.txtVergleichMit2.EvrovanSetDefaultValue = True
+        Me.txtVergleichMit2.EvrovanWinContextMenuEnabled = True
         '
         'cmbVergleich2
         '
@@ -797,16 +797,16 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichMit1.Size = New System.Drawing.Size(135, 20)
         Me.txtVergleichMit1.TabIndex = 6
         Me.txtVergleichMit1.Tag = "VergleichStandard"
-        Me.txtVergleichMit1.BelletraDataBoundProzentBox = False
-        Me.txtVergleichMit1.BelletraFormatEnabled = False
-        Me.txtVergleichMit1.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichMit1.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
-        Me.txtVergleichMit1.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichMit1.BelletraOnFocusTextSelected = False
-        Me.txtVergleichMit1.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichMit1.BelletraProzentText = "0,00000"
-        Me.txtVergleichMit1.BelletraSetDefaultValue = True
-        Me.txtVergleichMit1.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichMit1.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichMit1.EvrovanFormatEnabled = False
+        Me.txtVergleichMit1.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichMit1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtVergleichMit1.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichMit1.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichMit1.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichMit1.EvrovanProzentText = "0,00000"
+        Me.txtVergleichMit1.EvrovanSetDefaultValue = True
+        Me.txtVergleichMit1.EvrovanWinContextMenuEnabled = True
         '
         'cmbVergleich1
         '
@@ -886,7 +886,7 @@ Partial Class AdrErweitertEingrenzung
         Me.grpSortierenDannNach.TabIndex = 5
         Me.grpSortierenDannNach.TabStop = False
         Me.grpSortierenDannNach.Text = "dann nach"
-        Me.grpSortierenDannNach.BelletraScalingEnabled = True
+        Me.grpSortierenDannNach.EvrovanScalingEnabled = True
         '
         'radSortDannNachAbsteigend
         '
@@ -900,7 +900,7 @@ Partial Class AdrErweitertEingrenzung
         Me.radSortDannNachAbsteigend.Text = "Absteigend"
         Me.radSortDannNachAbsteigend.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.radSortDannNachAbsteigend.UseVisualStyleBackColor = True
-        Me.radSortDannNachAbsteigend.BelletraRadionButtonValue = 1
+        Me.radSortDannNachAbsteigend.EvrovanRadionButtonValue = 1
         '
         'radSortDannNachAufsteigend
         '
@@ -915,7 +915,7 @@ Partial Class AdrErweitertEingrenzung
         Me.radSortDannNachAufsteigend.Text = "Aufsteigend"
         Me.radSortDannNachAufsteigend.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.radSortDannNachAufsteigend.UseVisualStyleBackColor = True
-        Me.radSortDannNachAufsteigend.BelletraRadionButtonValue = 0
+        Me.radSortDannNachAufsteigend.EvrovanRadionButtonValue = 0
         '
         'cmbSortierenDannNach
         '
@@ -947,7 +947,7 @@ Partial Class AdrErweitertEingrenzung
         Me.grpSortierenNach.TabIndex = 4
         Me.grpSortierenNach.TabStop = False
         Me.grpSortierenNach.Text = "Sortieren nach"
-        Me.grpSortierenNach.BelletraScalingEnabled = True
+        Me.grpSortierenNach.EvrovanScalingEnabled = True
         '
         'radSortNachAbsteigend
         '
@@ -961,7 +961,7 @@ Partial Class AdrErweitertEingrenzung
         Me.radSortNachAbsteigend.Text = "Absteigend"
         Me.radSortNachAbsteigend.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.radSortNachAbsteigend.UseVisualStyleBackColor = True
-        Me.radSortNachAbsteigend.BelletraRadionButtonValue = 1
+        Me.radSortNachAbsteigend.EvrovanRadionButtonValue = 1
         '
         'radSortNachAufsteigend
         '
@@ -976,7 +976,7 @@ Partial Class AdrErweitertEingrenzung
         Me.radSortNachAufsteigend.Text = "Aufsteigend"
         Me.radSortNachAufsteigend.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.radSortNachAufsteigend.UseVisualStyleBackColor = True
-        Me.radSortNachAufsteigend.BelletraRadionButtonValue = 0
+        Me.radSortNachAufsteigend.EvrovanRadionButtonValue = 0
         '
         'cmbSortierenNachFeld
         '
@@ -1057,7 +1057,7 @@ Partial Class AdrErweitertEingrenzung
         Me.BelletraGroupBox2.TabIndex = 62
         Me.BelletraGroupBox2.TabStop = False
         Me.BelletraGroupBox2.Text = "Datum"
-        Me.BelletraGroupBox2.BelletraScalingEnabled = True
+        Me.BelletraGroupBox2.EvrovanScalingEnabled = True
         '
         'ctlEingRechDatum
         '
@@ -1080,7 +1080,7 @@ Partial Class AdrErweitertEingrenzung
         Me.dtpRechDatumBis.TabIndex = 57
         Me.dtpRechDatumBis.Value = New Date(2022, 11, 17, 0, 0, 0, 0)
         Me.dtpRechDatumBis.ValueChangedCallback = Nothing
-        Me.dtpRechDatumBis.BelletraDateTimePickerLevel = Belletra.Controls.BelletraDateTimePicker.BelletraDateTimeLevel.BelletraDateTimeLevelDefault
+        Me.dtpRechDatumBis.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Standard
         '
         'dtpRechDatumVon
         '
@@ -1092,7 +1092,7 @@ Partial Class AdrErweitertEingrenzung
         Me.dtpRechDatumVon.TabIndex = 56
         Me.dtpRechDatumVon.Value = New Date(2022, 11, 17, 0, 0, 0, 0)
         Me.dtpRechDatumVon.ValueChangedCallback = Nothing
-        Me.dtpRechDatumVon.BelletraDateTimePickerLevel = Belletra.Controls.BelletraDateTimePicker.BelletraDateTimeLevel.BelletraDateTimeLevelDefault
+        Me.dtpRechDatumVon.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Standard
         '
         'Label13
         '
@@ -1114,7 +1114,7 @@ Partial Class AdrErweitertEingrenzung
         Me.BelletraGroupBox1.TabIndex = 61
         Me.BelletraGroupBox1.TabStop = False
         Me.BelletraGroupBox1.Text = "Netto"
-        Me.BelletraGroupBox1.BelletraScalingEnabled = True
+        Me.BelletraGroupBox1.EvrovanScalingEnabled = True
         '
         'txtUmsatzNettoVon
         '
@@ -1124,16 +1124,16 @@ Partial Class AdrErweitertEingrenzung
         Me.txtUmsatzNettoVon.TabIndex = 0
         Me.txtUmsatzNettoVon.Text = "0,00"
         Me.txtUmsatzNettoVon.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtUmsatzNettoVon.BelletraDataBoundProzentBox = False
-        Me.txtUmsatzNettoVon.BelletraFormatEnabled = True
-        Me.txtUmsatzNettoVon.BelletraFormatString = "#,##0.00"
-        Me.txtUmsatzNettoVon.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
-        Me.txtUmsatzNettoVon.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtUmsatzNettoVon.BelletraOnFocusTextSelected = False
-        Me.txtUmsatzNettoVon.BelletraProzentAusgabeAktivieren = False
-        Me.txtUmsatzNettoVon.BelletraProzentText = "0,00000"
-        Me.txtUmsatzNettoVon.BelletraSetDefaultValue = True
-        Me.txtUmsatzNettoVon.BelletraWinContextMenuEnabled = True
+        Me.txtUmsatzNettoVon.EvrovanDataBoundProzentBox = False
+        Me.txtUmsatzNettoVon.EvrovanFormatEnabled = True
+        Me.txtUmsatzNettoVon.EvrovanFormatString = "#,##0.00"
+        Me.txtUmsatzNettoVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtUmsatzNettoVon.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtUmsatzNettoVon.EvrovanOnFocusTextSelected = False
+        Me.txtUmsatzNettoVon.EvrovanProzentAusgabeAktivieren = False
+        Me.txtUmsatzNettoVon.EvrovanProzentText = "0,00000"
+        Me.txtUmsatzNettoVon.EvrovanSetDefaultValue = True
+        Me.txtUmsatzNettoVon.EvrovanWinContextMenuEnabled = True
         '
         'txtUmsatzNettoBis
         '
@@ -1143,16 +1143,16 @@ Partial Class AdrErweitertEingrenzung
         Me.txtUmsatzNettoBis.TabIndex = 1
         Me.txtUmsatzNettoBis.Text = "0,00"
         Me.txtUmsatzNettoBis.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtUmsatzNettoBis.BelletraDataBoundProzentBox = False
-        Me.txtUmsatzNettoBis.BelletraFormatEnabled = True
-        Me.txtUmsatzNettoBis.BelletraFormatString = "#,##0.00"
-        Me.txtUmsatzNettoBis.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.vierbtDezimal
-        Me.txtUmsatzNettoBis.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtUmsatzNettoBis.BelletraOnFocusTextSelected = False
-        Me.txtUmsatzNettoBis.BelletraProzentAusgabeAktivieren = False
-        Me.txtUmsatzNettoBis.BelletraProzentText = "0,00000"
-        Me.txtUmsatzNettoBis.BelletraSetDefaultValue = True
-        Me.txtUmsatzNettoBis.BelletraWinContextMenuEnabled = True
+        Me.txtUmsatzNettoBis.EvrovanDataBoundProzentBox = False
+        Me.txtUmsatzNettoBis.EvrovanFormatEnabled = True
+        Me.txtUmsatzNettoBis.EvrovanFormatString = "#,##0.00"
+        Me.txtUmsatzNettoBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtUmsatzNettoBis.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtUmsatzNettoBis.EvrovanOnFocusTextSelected = False
+        Me.txtUmsatzNettoBis.EvrovanProzentAusgabeAktivieren = False
+        Me.txtUmsatzNettoBis.EvrovanProzentText = "0,00000"
+        Me.txtUmsatzNettoBis.EvrovanSetDefaultValue = True
+        Me.txtUmsatzNettoBis.EvrovanWinContextMenuEnabled = True
         '
         'Label9
         '
@@ -1190,7 +1190,7 @@ Partial Class AdrErweitertEingrenzung
         Me.grpInteressen.TabIndex = 30
         Me.grpInteressen.TabStop = False
         Me.grpInteressen.Text = "Interessensgebiete"
-        Me.grpInteressen.BelletraScalingEnabled = True
+        Me.grpInteressen.EvrovanScalingEnabled = True
         '
         'cmbInteresseVerknpf1
         '
@@ -1362,9 +1362,9 @@ Partial Class AdrErweitertEingrenzung
         Me.btnSpeichern.Belletra_BorderRadius = 0
         Me.btnSpeichern.Belletra_BorderSize = 1
         Me.btnSpeichern.Belletra_UseCustomFlatDesign = False
-        Me.btnSpeichern.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Small
-        Me.btnSpeichern.BelletraClickOnEnter = False
-        Me.btnSpeichern.BelletraImageKey = "Speichern"
+        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnSpeichern.EvrovanClickOnEnter = False
+        Me.btnSpeichern.EvrovanImageKey = "Speichern"
         '
         'btnLoeschen
         '
@@ -1386,9 +1386,9 @@ Partial Class AdrErweitertEingrenzung
         Me.btnLoeschen.Belletra_BorderRadius = 0
         Me.btnLoeschen.Belletra_BorderSize = 1
         Me.btnLoeschen.Belletra_UseCustomFlatDesign = False
-        Me.btnLoeschen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Small
-        Me.btnLoeschen.BelletraClickOnEnter = False
-        Me.btnLoeschen.BelletraImageKey = "Minus"
+        Me.btnLoeschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnLoeschen.EvrovanClickOnEnter = False
+        Me.btnLoeschen.EvrovanImageKey = "Minus"
         '
         'btnNeu
         '
@@ -1410,9 +1410,9 @@ Partial Class AdrErweitertEingrenzung
         Me.btnNeu.Belletra_BorderRadius = 0
         Me.btnNeu.Belletra_BorderSize = 1
         Me.btnNeu.Belletra_UseCustomFlatDesign = False
-        Me.btnNeu.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Small
-        Me.btnNeu.BelletraClickOnEnter = False
-        Me.btnNeu.BelletraImageKey = "Plus"
+        Me.btnNeu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnNeu.EvrovanClickOnEnter = False
+        Me.btnNeu.EvrovanImageKey = "Plus"
         '
         'cmbAuswahl
         '
@@ -1441,8 +1441,8 @@ Partial Class AdrErweitertEingrenzung
         Me.Name = "AdrErweitertEingrenzung"
         Me.Text = "Adresse eingrenzen"
         Me.TopMost = True
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.TabControl1.ResumeLayout(False)
         Me.TabFiltern.ResumeLayout(False)
         Me.TabFiltern.PerformLayout()

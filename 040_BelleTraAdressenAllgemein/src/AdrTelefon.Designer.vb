@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrTelefon
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -20,12 +20,12 @@ Partial Class AdrTelefon
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrTelefon))
-        Me.BelletraLabel1 = New Belletra.Basis.Controls.BelletraLabel()
-        Me.txtNummer = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.btnAbbrechen = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnTelefon = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnSMS = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnOptionen = New Belletra.Basis.Controls.BelletraButton()
+        Me.BelletraLabel1 = New Quatero.Controls.EvrovanLabel()
+        Me.txtNummer = New Quatero.Controls.EvrovanTextBox()
+        Me.btnAbbrechen = New Quatero.Controls.EvrovanButton()
+        Me.btnTelefon = New Quatero.Controls.EvrovanButton()
+        Me.btnSMS = New Quatero.Controls.EvrovanButton()
+        Me.btnOptionen = New Quatero.Controls.EvrovanButton()
         Me.SuspendLayout()
         '
         'BelletraLabel1
@@ -36,7 +36,7 @@ Partial Class AdrTelefon
         Me.BelletraLabel1.Size = New System.Drawing.Size(54, 13)
         Me.BelletraLabel1.TabIndex = 0
         Me.BelletraLabel1.Text = "TelefonNr"
-        Me.BelletraLabel1.BelletraWährungAnzeigen = False
+        Me.BelletraLabel1.EvrovanWährungAnzeigen = False
         '
         'txtNummer
         '
@@ -46,16 +46,16 @@ Partial Class AdrTelefon
         Me.txtNummer.Name = "txtNummer"
         Me.txtNummer.Size = New System.Drawing.Size(235, 20)
         Me.txtNummer.TabIndex = 0
-        Me.txtNummer.BelletraDataBoundProzentBox = False
-        Me.txtNummer.BelletraFormatEnabled = False
-        Me.txtNummer.BelletraFormatString = "#,##0.00"
-        Me.txtNummer.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Betrag
-        Me.txtNummer.BelletraOnFocusCursorOnTextEnd = True
-        Me.txtNummer.BelletraOnFocusTextSelected = False
-        Me.txtNummer.BelletraProzentAusgabeAktivieren = False
-        Me.txtNummer.BelletraProzentText = "0,00000"
-        Me.txtNummer.BelletraSetDefaultValue = True
-        Me.txtNummer.BelletraWinContextMenuEnabled = True
+        Me.txtNummer.EvrovanDataBoundProzentBox = False
+        Me.txtNummer.EvrovanFormatEnabled = False
+        Me.txtNummer.EvrovanFormatString = "#,##0.00"
+        Me.txtNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtNummer.EvrovanOnFocusCursorOnTextEnd = True
+        Me.txtNummer.EvrovanOnFocusTextSelected = False
+        Me.txtNummer.EvrovanProzentAusgabeAktivieren = False
+        Me.txtNummer.EvrovanProzentText = "0,00000"
+        Me.txtNummer.EvrovanSetDefaultValue = True
+        Me.txtNummer.EvrovanWinContextMenuEnabled = True
         '
         'btnAbbrechen
         '
@@ -78,9 +78,9 @@ Partial Class AdrTelefon
         Me.btnAbbrechen.Belletra_BorderRadius = 3
         Me.btnAbbrechen.Belletra_BorderSize = 1
         Me.btnAbbrechen.Belletra_UseCustomFlatDesign = False
-        Me.btnAbbrechen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnAbbrechen.BelletraClickOnEnter = False
-        Me.btnAbbrechen.BelletraImageKey = Nothing
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnAbbrechen.EvrovanClickOnEnter = False
+        Me.btnAbbrechen.EvrovanImageKey = Nothing
         '
         'btnTelefon
         '
@@ -105,9 +105,9 @@ Partial Class AdrTelefon
         Me.btnTelefon.Belletra_BorderRadius = 0
         Me.btnTelefon.Belletra_BorderSize = 1
         Me.btnTelefon.Belletra_UseCustomFlatDesign = False
-        Me.btnTelefon.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnTelefon.BelletraClickOnEnter = False
-        Me.btnTelefon.BelletraImageKey = "Telefon"
+        Me.btnTelefon.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnTelefon.EvrovanClickOnEnter = False
+        Me.btnTelefon.EvrovanImageKey = "Telefon"
         Me.btnTelefon.Visible = False
         '
         'btnSMS
@@ -133,9 +133,9 @@ Partial Class AdrTelefon
         Me.btnSMS.Belletra_BorderRadius = 0
         Me.btnSMS.Belletra_BorderSize = 1
         Me.btnSMS.Belletra_UseCustomFlatDesign = False
-        Me.btnSMS.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnSMS.BelletraClickOnEnter = False
-        Me.btnSMS.BelletraImageKey = "Handy"
+        Me.btnSMS.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnSMS.EvrovanClickOnEnter = False
+        Me.btnSMS.EvrovanImageKey = "Handy"
         '
         'btnOptionen
         '
@@ -160,9 +160,9 @@ Partial Class AdrTelefon
         Me.btnOptionen.Belletra_BorderRadius = 3
         Me.btnOptionen.Belletra_BorderSize = 1
         Me.btnOptionen.Belletra_UseCustomFlatDesign = False
-        Me.btnOptionen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnOptionen.BelletraClickOnEnter = False
-        Me.btnOptionen.BelletraImageKey = "Einstellungen"
+        Me.btnOptionen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnOptionen.EvrovanClickOnEnter = False
+        Me.btnOptionen.EvrovanImageKey = "Einstellungen"
         '
         'AdrTelefon
         '
@@ -181,17 +181,17 @@ Partial Class AdrTelefon
         Me.Name = "AdrTelefon"
         Me.ShowInTaskbar = False
         Me.Text = "Telefonnummer wählen"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.ResumeLayout(False)
         Me.PerformLayout
 
 End Sub
 
-    Friend WithEvents BelletraLabel1 As Belletra.Basis.Controls.BelletraLabel
-    Friend WithEvents txtNummer As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents btnAbbrechen As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnTelefon As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnSMS As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnOptionen As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents BelletraLabel1 As Quatero.Controls.EvrovanLabel
+    Friend WithEvents txtNummer As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents btnAbbrechen As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnTelefon As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnSMS As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnOptionen As Quatero.Controls.EvrovanButton
 End Class

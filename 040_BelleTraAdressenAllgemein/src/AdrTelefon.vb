@@ -1,10 +1,10 @@
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Forms
 Imports System.Windows.Forms
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.Controls
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Controls
 
 Public Class AdrTelefon
-    Inherits BelletraForm
+    Inherits EvrovanForm
 
     Public Declare Function tapiRequestMakeCall Lib "tapi32.dll" (ByVal stNumber As String, ByVal stDummy1 As String, ByVal stDummy2 As String, ByVal stDummy3 As String) As Long
 

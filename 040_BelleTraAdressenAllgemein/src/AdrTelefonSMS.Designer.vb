@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrTelefonSMS
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -20,14 +20,14 @@ Partial Class AdrTelefonSMS
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AdrTelefonSMS))
-        Me.txtSMSText = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.BelletraLabel1 = New Belletra.Basis.Controls.BelletraLabel()
-        Me.txtNummer = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtZeichen = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.BelletraLabel2 = New Belletra.Basis.Controls.BelletraLabel()
-        Me.btnSenden = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnAbbrechen = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnSchließen = New Belletra.Basis.Controls.BelletraButton()
+        Me.txtSMSText = New Quatero.Controls.EvrovanTextBox()
+        Me.BelletraLabel1 = New Quatero.Controls.EvrovanLabel()
+        Me.txtNummer = New Quatero.Controls.EvrovanTextBox()
+        Me.txtZeichen = New Quatero.Controls.EvrovanTextBox()
+        Me.BelletraLabel2 = New Quatero.Controls.EvrovanLabel()
+        Me.btnSenden = New Quatero.Controls.EvrovanButton()
+        Me.btnAbbrechen = New Quatero.Controls.EvrovanButton()
+        Me.btnSchließen = New Quatero.Controls.EvrovanButton()
         Me.SuspendLayout()
         '
         'txtSMSText
@@ -41,13 +41,13 @@ Partial Class AdrTelefonSMS
         Me.txtSMSText.Multiline = True
         Me.txtSMSText.Name = "txtSMSText"
         Me.txtSMSText.Size = New System.Drawing.Size(249, 207)
-        Me.txtSMSText.BelletraDataBoundProzentBox = False
-        Me.txtSMSText.BelletraFormatEnabled = False
-        Me.txtSMSText.BelletraFormatString = "#,##0.00"
-        Me.txtSMSText.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Kein
-        Me.txtSMSText.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtSMSText.BelletraProzentAusgabeAktivieren = False
-        Me.txtSMSText.BelletraProzentText = "0,00000"
+        Me.txtSMSText.EvrovanDataBoundProzentBox = False
+        Me.txtSMSText.EvrovanFormatEnabled = False
+        Me.txtSMSText.EvrovanFormatString = "#,##0.00"
+        Me.txtSMSText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtSMSText.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtSMSText.EvrovanProzentAusgabeAktivieren = False
+        Me.txtSMSText.EvrovanProzentText = "0,00000"
         Me.txtSMSText.TabIndex = 0
         '
         'BelletraLabel1
@@ -58,7 +58,7 @@ Partial Class AdrTelefonSMS
         Me.BelletraLabel1.Location = New System.Drawing.Point(12, 296)
         Me.BelletraLabel1.Name = "BelletraLabel1"
         Me.BelletraLabel1.Size = New System.Drawing.Size(46, 13)
-        Me.BelletraLabel1.BelletraWährungAnzeigen = False
+        Me.BelletraLabel1.EvrovanWährungAnzeigen = False
         Me.BelletraLabel1.TabIndex = 1
         Me.BelletraLabel1.Text = "Nummer"
         '
@@ -71,13 +71,13 @@ Partial Class AdrTelefonSMS
         Me.txtNummer.Name = "txtNummer"
         Me.txtNummer.ReadOnly = True
         Me.txtNummer.Size = New System.Drawing.Size(198, 20)
-        Me.txtNummer.BelletraDataBoundProzentBox = False
-        Me.txtNummer.BelletraFormatEnabled = False
-        Me.txtNummer.BelletraFormatString = "#,##0.00"
-        Me.txtNummer.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Kein
-        Me.txtNummer.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtNummer.BelletraProzentAusgabeAktivieren = False
-        Me.txtNummer.BelletraProzentText = "0,00000"
+        Me.txtNummer.EvrovanDataBoundProzentBox = False
+        Me.txtNummer.EvrovanFormatEnabled = False
+        Me.txtNummer.EvrovanFormatString = "#,##0.00"
+        Me.txtNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtNummer.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtNummer.EvrovanProzentAusgabeAktivieren = False
+        Me.txtNummer.EvrovanProzentText = "0,00000"
         Me.txtNummer.TabIndex = 2
         Me.txtNummer.TabStop = False
         '
@@ -90,13 +90,13 @@ Partial Class AdrTelefonSMS
         Me.txtZeichen.Name = "txtZeichen"
         Me.txtZeichen.ReadOnly = True
         Me.txtZeichen.Size = New System.Drawing.Size(198, 20)
-        Me.txtZeichen.BelletraDataBoundProzentBox = False
-        Me.txtZeichen.BelletraFormatEnabled = False
-        Me.txtZeichen.BelletraFormatString = "#,##0.00"
-        Me.txtZeichen.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Kein
-        Me.txtZeichen.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtZeichen.BelletraProzentAusgabeAktivieren = False
-        Me.txtZeichen.BelletraProzentText = "0,00000"
+        Me.txtZeichen.EvrovanDataBoundProzentBox = False
+        Me.txtZeichen.EvrovanFormatEnabled = False
+        Me.txtZeichen.EvrovanFormatString = "#,##0.00"
+        Me.txtZeichen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtZeichen.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtZeichen.EvrovanProzentAusgabeAktivieren = False
+        Me.txtZeichen.EvrovanProzentText = "0,00000"
         Me.txtZeichen.TabIndex = 4
         Me.txtZeichen.TabStop = False
         '
@@ -108,7 +108,7 @@ Partial Class AdrTelefonSMS
         Me.BelletraLabel2.Location = New System.Drawing.Point(12, 318)
         Me.BelletraLabel2.Name = "BelletraLabel2"
         Me.BelletraLabel2.Size = New System.Drawing.Size(46, 13)
-        Me.BelletraLabel2.BelletraWährungAnzeigen = False
+        Me.BelletraLabel2.EvrovanWährungAnzeigen = False
         Me.BelletraLabel2.TabIndex = 3
         Me.BelletraLabel2.Text = "Zeichen"
         '
@@ -119,9 +119,9 @@ Partial Class AdrTelefonSMS
         Me.btnSenden.Location = New System.Drawing.Point(181, 342)
         Me.btnSenden.Name = "btnSenden"
         Me.btnSenden.Size = New System.Drawing.Size(81, 23)
-        Me.btnSenden.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnSenden.BelletraClickOnEnter = False
-        Me.btnSenden.BelletraImageKey = Nothing
+        Me.btnSenden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnSenden.EvrovanClickOnEnter = False
+        Me.btnSenden.EvrovanImageKey = Nothing
         Me.btnSenden.TabIndex = 5
         Me.btnSenden.TabStop = False
         Me.btnSenden.Text = "Senden"
@@ -134,9 +134,9 @@ Partial Class AdrTelefonSMS
         Me.btnAbbrechen.Location = New System.Drawing.Point(12, 342)
         Me.btnAbbrechen.Name = "btnAbbrechen"
         Me.btnAbbrechen.Size = New System.Drawing.Size(81, 23)
-        Me.btnAbbrechen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnAbbrechen.BelletraClickOnEnter = False
-        Me.btnAbbrechen.BelletraImageKey = Nothing
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnAbbrechen.EvrovanClickOnEnter = False
+        Me.btnAbbrechen.EvrovanImageKey = Nothing
         Me.btnAbbrechen.TabIndex = 6
         Me.btnAbbrechen.TabStop = False
         Me.btnAbbrechen.Text = "Abbrechen"
@@ -151,9 +151,9 @@ Partial Class AdrTelefonSMS
         Me.btnSchließen.Location = New System.Drawing.Point(236, 12)
         Me.btnSchließen.Name = "btnSchließen"
         Me.btnSchließen.Size = New System.Drawing.Size(26, 24)
-        Me.btnSchließen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnSchließen.BelletraClickOnEnter = False
-        Me.btnSchließen.BelletraImageKey = Nothing
+        Me.btnSchließen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnSchließen.EvrovanClickOnEnter = False
+        Me.btnSchließen.EvrovanImageKey = Nothing
         Me.btnSchließen.TabIndex = 7
         Me.btnSchließen.Text = "X"
         Me.btnSchließen.UseVisualStyleBackColor = False
@@ -177,19 +177,19 @@ Partial Class AdrTelefonSMS
         Me.MinimizeBox = False
         Me.Name = "AdrTelefonSMS"
         Me.ShowInTaskbar = False
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.Text = "SMS Senden"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents txtSMSText As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents BelletraLabel1 As Belletra.Basis.Controls.BelletraLabel
-    Friend WithEvents txtNummer As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtZeichen As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents BelletraLabel2 As Belletra.Basis.Controls.BelletraLabel
-    Friend WithEvents btnSenden As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnAbbrechen As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnSchließen As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents txtSMSText As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents BelletraLabel1 As Quatero.Controls.EvrovanLabel
+    Friend WithEvents txtNummer As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtZeichen As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents BelletraLabel2 As Quatero.Controls.EvrovanLabel
+    Friend WithEvents btnSenden As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnAbbrechen As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnSchließen As Quatero.Controls.EvrovanButton
 End Class

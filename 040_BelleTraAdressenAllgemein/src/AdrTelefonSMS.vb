@@ -1,11 +1,11 @@
 Option Strict On
 
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen.UtilString
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen.UtilString
+Imports Quatero.Basis.Forms
 
 Public Class AdrTelefonSMS
-    Inherits BelletraForm
+    Inherits EvrovanForm
 
 #Region " Properties "
 
@@ -33,7 +33,7 @@ Public Class AdrTelefonSMS
     )
         Me.InitializeComponent()
 
-        Me.BelletraFormAutoBackColorEnabled = False
+        Me.EvrovanFormAutoBackColorEnabled = False
 
         Me.TelefonNr = nTelefonNr
         Me.SMSText = nSMSText

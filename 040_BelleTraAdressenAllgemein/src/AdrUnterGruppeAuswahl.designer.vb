@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AdrUnterGruppeAuswahl
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -22,10 +22,10 @@ Partial Class AdrUnterGruppeAuswahl
     'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.cmbUnterGruppe = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.BelletraLabel1 = New Belletra.Basis.Controls.BelletraLabel()
-        Me.btnOK = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnAbbrechen = New Belletra.Basis.Controls.BelletraButton()
+        Me.cmbUnterGruppe = New Quatero.Controls.EvrovanComboBox()
+        Me.BelletraLabel1 = New Quatero.Controls.EvrovanLabel()
+        Me.btnOK = New Quatero.Controls.EvrovanButton()
+        Me.btnAbbrechen = New Quatero.Controls.EvrovanButton()
         Me.chkNichtMehrAnzeigen = New System.Windows.Forms.CheckBox()
         Me.SuspendLayout()
         '
@@ -47,7 +47,7 @@ Partial Class AdrUnterGruppeAuswahl
         Me.BelletraLabel1.TabIndex = 3
         Me.BelletraLabel1.Text = "Gruppe"
         Me.BelletraLabel1.TextAlign = System.Drawing.ContentAlignment.TopRight
-        Me.BelletraLabel1.BelletraWährungAnzeigen = False
+        Me.BelletraLabel1.EvrovanWährungAnzeigen = False
         '
         'btnOK
         '
@@ -68,9 +68,9 @@ Partial Class AdrUnterGruppeAuswahl
         Me.btnOK.Belletra_BorderRadius = 0
         Me.btnOK.Belletra_BorderSize = 1
         Me.btnOK.Belletra_UseCustomFlatDesign = False
-        Me.btnOK.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnOK.BelletraClickOnEnter = False
-        Me.btnOK.BelletraImageKey = Nothing
+        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnOK.EvrovanClickOnEnter = False
+        Me.btnOK.EvrovanImageKey = Nothing
         '
         'btnAbbrechen
         '
@@ -91,9 +91,9 @@ Partial Class AdrUnterGruppeAuswahl
         Me.btnAbbrechen.Belletra_BorderRadius = 3
         Me.btnAbbrechen.Belletra_BorderSize = 1
         Me.btnAbbrechen.Belletra_UseCustomFlatDesign = False
-        Me.btnAbbrechen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnAbbrechen.BelletraClickOnEnter = False
-        Me.btnAbbrechen.BelletraImageKey = Nothing
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnAbbrechen.EvrovanClickOnEnter = False
+        Me.btnAbbrechen.EvrovanImageKey = Nothing
         '
         'chkNichtMehrAnzeigen
         '
@@ -123,16 +123,16 @@ Partial Class AdrUnterGruppeAuswahl
         Me.MinimizeBox = False
         Me.Name = "AdrUnterGruppeAuswahl"
         Me.Text = "Gruppenauswahl "
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
 
-    Friend WithEvents cmbUnterGruppe As Belletra.Basis.Controls.BelletraComboBox
-    Friend WithEvents BelletraLabel1 As Belletra.Basis.Controls.BelletraLabel
-    Friend WithEvents btnOK As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnAbbrechen As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents cmbUnterGruppe As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents BelletraLabel1 As Quatero.Controls.EvrovanLabel
+    Friend WithEvents btnOK As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnAbbrechen As Quatero.Controls.EvrovanButton
     Friend WithEvents chkNichtMehrAnzeigen As System.Windows.Forms.CheckBox
 End Class

@@ -1,10 +1,10 @@
 Imports System.ServiceModel
-Imports Belletra.Basis
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.WPF
 
 <ServiceContract>
 Public Interface IZeiterfassungService
-    Inherits WPF.BelletraWCFCommunication.BaseServiceContract
+    Inherits WPF.EvrovanWCFCommunication.BaseServiceContract
 
     ''' <summary>
     ''' Not marked one way, so the caller waits for the reply.

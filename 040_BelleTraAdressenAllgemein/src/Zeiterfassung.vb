@@ -1,6 +1,6 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Forms
 
 ''' <summary>
 ''' Books working and pause times for one address, given by AdrNummer and AdrGruppe, into
@@ -157,7 +157,7 @@ Public Class Zeiterfassung
                 If ZusatzPausenZeit > 0 Then
                     'statt einer 10min Pause wollen 2x 5min verbuchen:
                     If (Bis - AngemeldetVon_ZeitBuchung).TotalMinutes < ZusatzPausenZeit Then
-                        BelletraMsgBox.Show("Pausenzeit muss kleiner als die Arbeitszeit sein. Sie wurden abgemeldet aber die zusätzliche Pausenzeit wurde nicht vermerkt", BelletraMsgBoxStyle.OKOnly)
+                        EvrovanMsgBox.Show("Pausenzeit muss kleiner als die Arbeitszeit sein. Sie wurden abgemeldet aber die zusätzliche Pausenzeit wurde nicht vermerkt", EvrovanMsgBoxStyle.ButtonOKOnly)
                         Return Result.OK
                     End If
                     Dim neueAbmeldeZeit As DateTime = DateAdd(DateInterval.Minute, ZusatzPausenZeit, Von)
@@ -200,7 +200,7 @@ Public Class Zeiterfassung
         Dim Menge As Double = 0
         ' Neuanlage is refused while an entry of this kind is still open.
         If EintragFürDenTagVorhanden AndAlso Buchungsfunktion = eBuchungsFunktionen.Neuanlage Then
-            BelletraMsgBox.Show("Es gibt an diesem Tag bereits eine Buchung", BelletraMsgBoxStyle.OKOnly, "Neue Buchung für den " & BuchungsDatum.ToShortDateString)
+            EvrovanMsgBox.Show("Es gibt an diesem Tag bereits eine Buchung", EvrovanMsgBoxStyle.ButtonOKOnly, "Neue Buchung für den " & BuchungsDatum.ToShortDateString)
             Result.OK = False
             Return Result
         ElseIf EintragFürDenTagVorhanden AndAlso Buchungsfunktion = eBuchungsFunktionen.Start Then
@@ -221,7 +221,7 @@ Public Class Zeiterfassung
             ' Example: start 09:00, stop 09:02 asks the user. Yes deletes the entry; No leaves it
             ' open and returns OK False.
             If DateDiff(DateInterval.Minute, vonA, Bis) < 3 Then
-                If BelletraMsgBox.Show("Es sind seit dem Start weniger als 3 Minuten vergangen", BelletraMsgBoxStyle.YesNo, "Zeit löschen - Fehler", "Zeit weiter laufen lassen", "Zeit unter 3 Minuten") = BelletraMsgBoxResult.Yes Then
+                If EvrovanMsgBox.Show("Es sind seit dem Start weniger als 3 Minuten vergangen", EvrovanMsgBoxStyle.ButtonYesNo, "Zeit löschen - Fehler", "Zeit weiter laufen lassen", "Zeit unter 3 Minuten") = EvrovanMsgBoxResult.EvrovanYes Then
 
                     SQLConnect.RunSql("Delete From Adressen_Personal_Zeiten WHERE ID=" & ID_Aktuell, True, True, 30)
                     Result.OK = True

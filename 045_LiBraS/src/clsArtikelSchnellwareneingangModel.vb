@@ -15,8 +15,8 @@ Imports System.Security.Cryptography
 
 Imports Quatero.Basis
 Imports Quatero.Basis.Datenbank
-Imports Belletra.Basis
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis
+Imports Quatero.Basis.WPF
 
 Imports Belletra.Adressen
 Imports Belletra.Adressen.Allgemein

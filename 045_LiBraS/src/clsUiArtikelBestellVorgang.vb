@@ -2,7 +2,7 @@ Option Explicit On
 Option Infer Off
 
 Imports System.ComponentModel
-Imports Belletra.Basis
+Imports Quatero.Basis
 Imports Quatero.Basis
 Imports LiBraS.Artikel.Datenzugriff
 

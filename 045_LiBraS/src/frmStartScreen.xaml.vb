@@ -8,8 +8,8 @@ Imports System.Windows.Markup
 Imports LiBraS.Artikel.Datenzugriff
 Imports Quatero.Basis
 Imports Quatero.Basis.CommBase
-Imports Belletra.Basis
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis
+Imports Quatero.Basis.Registry
 Imports Belletra.Basis.Variables
 
 

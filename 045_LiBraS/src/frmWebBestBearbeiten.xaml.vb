@@ -20,8 +20,8 @@ Public Class frmWebBestBearbeiten
 		System.Windows.Input.MouseButtonEventArgs)
 			Dim objCell As DataGridCell = TryCast(sender, DataGridCell)
 			If objCell IsNot Nothing Then
-				Dim objRow As DataGridRow = Belletra.Basis.WPF.VisualTools.FindAncestor(Of DataGridRow)(objCell)
-				Dim objDataGrid As DataGrid = Belletra.Basis.WPF.VisualTools. _
+				Dim objRow As DataGridRow = Quatero.Basis.WPF.VisualTools.FindAncestor(Of DataGridRow)(objCell)
+				Dim objDataGrid As DataGrid = Quatero.Basis.WPF.VisualTools. _
 				 FindAncestor(Of DataGrid)(objCell)
 				If Not objCell.IsEditing AndAlso Not objCell.IsReadOnly Then
 					If Not objCell.IsEditing Then
@@ -59,7 +59,7 @@ Public Class frmWebBestBearbeiten
 			objAktDeMarkierenGrid = Nothing
 			If objCell IsNot Nothing Then
 				objAktDeMarkierenGrid = _
-				 Belletra.Basis.WPF.VisualTools.FindAncestor(Of DataGrid)(objCell)
+				 Quatero.Basis.WPF.VisualTools.FindAncestor(Of DataGrid)(objCell)
 				'entfernen von altem Markier-Kontextmenü, falls vorhanden
 				If objAktDeMarkierenGrid.ContextMenu Is Nothing Then
 					objAktDeMarkierenGrid.ContextMenu = New ContextMenu
@@ -77,24 +77,24 @@ Public Class frmWebBestBearbeiten
 						objAktDeMarkierenGrid.ContextMenu.Items.Remove(objMnu)
 					Next
 				End If
-				Dim strSpalte As String = "Positionen mit " & Belletra.Basis.WPF.VisualTools.GetDataGridHeaderText(objCell.Column)
+				Dim strSpalte As String = "Positionen mit " & Quatero.Basis.WPF.VisualTools.GetDataGridHeaderText(objCell.Column)
 				'wenn es eine Checkbox ist, Wert aus der Bindng holen
 				Dim strWert As String = ""
 				Dim objBinding As Binding = Nothing
 				Dim objBinding_Expression As BindingExpression
 
-				If Belletra.Basis.WPF.VisualTools.FindChild(Of TextBlock)(objCell) IsNot Nothing Then
-					Dim objTxb As TextBlock = Belletra.Basis.WPF.VisualTools.FindChild(Of TextBlock)(objCell)
+				If Quatero.Basis.WPF.VisualTools.FindChild(Of TextBlock)(objCell) IsNot Nothing Then
+					Dim objTxb As TextBlock = Quatero.Basis.WPF.VisualTools.FindChild(Of TextBlock)(objCell)
 					strWert = objTxb.Text
 					objBinding_Expression = BindingOperations.GetBindingExpression(objTxb, TextBlock.TextProperty)
 					objBinding = BindingOperations.GetBinding(objTxb, TextBlock.TextProperty)
-				ElseIf Belletra.Basis.WPF.VisualTools.FindChild(Of TextBox)(objCell) IsNot Nothing Then
-					Dim objTxb As TextBox = Belletra.Basis.WPF.VisualTools.FindChild(Of TextBox)(objCell)
+				ElseIf Quatero.Basis.WPF.VisualTools.FindChild(Of TextBox)(objCell) IsNot Nothing Then
+					Dim objTxb As TextBox = Quatero.Basis.WPF.VisualTools.FindChild(Of TextBox)(objCell)
 					strWert = objTxb.Text
 					objBinding_Expression = BindingOperations.GetBindingExpression(objTxb, TextBox.TextProperty)
 					objBinding = BindingOperations.GetBinding(objTxb, TextBox.TextProperty)
-				ElseIf Belletra.Basis.WPF.VisualTools.FindChild(Of CheckBox)(objCell) IsNot Nothing Then
-					Dim objChk As CheckBox = Belletra.Basis.WPF.VisualTools.FindChild(Of CheckBox)(objCell)
+				ElseIf Quatero.Basis.WPF.VisualTools.FindChild(Of CheckBox)(objCell) IsNot Nothing Then
+					Dim objChk As CheckBox = Quatero.Basis.WPF.VisualTools.FindChild(Of CheckBox)(objCell)
 					' The Boolean becomes the text "True" or "False", which CBool in DoDeMarkieren
 					' turns back into a Boolean.
 					strWert = objChk.IsChecked.Value
@@ -182,7 +182,7 @@ Public Class frmWebBestBearbeiten
 				' put the cell into edit mode.
 				If e.Key = Key.Space OrElse e.Key = Key.Enter Then
 
-					Dim objDataGrid As DataGrid = Belletra.Basis.WPF.VisualTools. _
+					Dim objDataGrid As DataGrid = Quatero.Basis.WPF.VisualTools. _
 					FindVisualParent(Of DataGrid)(objCell)
 					Dim objBestVorgang As Artikel.Datenzugriff.clsWebBestVorgang = _
 					 TryCast(objDataGrid.CurrentItem, Artikel.Datenzugriff.clsWebBestVorgang)

@@ -1,8 +1,8 @@
-Imports Belletra.Basis
+Imports Quatero.Basis
 Imports Belletra.Basis.Variables
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.Datenbank
 
 Public Class Base4BitLagerService
 

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Text
 Imports LibrasFTPDLL
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 ''' <summary>
 ''' Collects till and invoice sales for LgBuch, merges bundle rows, writes one pipe-separated ASCII
@@ -20,7 +20,7 @@ Public Class LgBuchAPI
             Return False
         End If
         If Variables.GlobalVar.LgBuch_LokalerPfad = "" OrElse Variables.GlobalVar.LGBuch_DateiKürzel = "" OrElse Variables.GlobalVar.LgBuch_Username = "" OrElse Variables.GlobalVar.LgBuch_Password = "" OrElse Variables.GlobalVar.LgBuch_Hostname = "" Then
-            Forms.BelletraMsgBox.Show($"Einstellungen für LgBuch Export nicht sauber hinterlegt.{vbCrLf}Bitte Einstellungen prüfen!{vbCrLf & vbCrLf}Export wird abgebrochen", Forms.BelletraMsgBoxStyle.OKOnly, "LgBuch Export")
+            Forms.EvrovanMsgBox.Show($"Einstellungen für LgBuch Export nicht sauber hinterlegt.{vbCrLf}Bitte Einstellungen prüfen!{vbCrLf & vbCrLf}Export wird abgebrochen", Forms.EvrovanMsgBoxStyle.ButtonOKOnly, "LgBuch Export")
             Return False
         End If
         If manuellesDatum = False Then

@@ -1,5 +1,5 @@
 Imports System.Text
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 ''' <summary>
 ''' One LgBuch sale line: date, branch, GTIN, signed quantity, price in cents and sale type,

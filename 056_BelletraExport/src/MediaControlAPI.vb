@@ -1,7 +1,7 @@
 Imports System.IO
 Imports Newtonsoft.Json
 Imports LibrasFTPDLL
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 ''' <summary>
 ''' Collects till and invoice sales for MediaControl, merges bundle rows, writes one indented JSON
@@ -20,7 +20,7 @@ Public Class MediaControlAPI
             Return False
         End If
         If Variables.GlobalVar.mediacontrol_LokalerDateiname = "" OrElse Variables.GlobalVar.mediacontrol_ShopID = "" OrElse Variables.GlobalVar.mediacontrol_Username = "" OrElse Variables.GlobalVar.mediacontrol_Password = "" OrElse Variables.GlobalVar.MediaControl_Hostname = "" Then
-            Forms.BelletraMsgBox.Show($"Einstellungen für MediaControl Export nicht sauber hinterlegt.{vbCrLf}Bitte Einstellungen prüfen!{vbCrLf & vbCrLf}Export wird abgebrochen", Forms.BelletraMsgBoxStyle.OKOnly, "MediaControl Export")
+            Forms.EvrovanMsgBox.Show($"Einstellungen für MediaControl Export nicht sauber hinterlegt.{vbCrLf}Bitte Einstellungen prüfen!{vbCrLf & vbCrLf}Export wird abgebrochen", Forms.EvrovanMsgBoxStyle.ButtonOKOnly, "MediaControl Export")
             Return False
         End If
 

@@ -1,5 +1,5 @@
 Imports Newtonsoft.Json
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 ''' <summary>
 ''' One MediaControl sale, serialized into the JSON array. Unlike LgBuch, it carries title, buyer

@@ -1,8 +1,8 @@
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.App
-Imports Belletra.Basis
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.App
+Imports Quatero.Basis
 Imports System.Data
 Imports Belletra.Basis.Variables
 
@@ -108,7 +108,7 @@ Public MustInherit Class SalesCollector
                 Return DefaultVonDatum
             End If
 
-            If MitMeldung Then BelletraMsgBox.Show("Achtung: Es wurde festgestellt, dass zuletzt am " & dt.Rows(0).Item("BisDatum").ToString() & " Daten gesendet wurde. Das VonDatum wird auf den " & dtAktueller & " gesetzt", , "Abverkaufsdaten")
+            If MitMeldung Then EvrovanMsgBox.Show("Achtung: Es wurde festgestellt, dass zuletzt am " & dt.Rows(0).Item("BisDatum").ToString() & " Daten gesendet wurde. Das VonDatum wird auf den " & dtAktueller & " gesetzt", , "Abverkaufsdaten")
             Logging.Info(Logging.LibrasModul.Export, "Verkaufsdaten senden - " & Typ.ToString() & " - Es wurde festgestellt, dass zuletzt am " & dt.Rows(0).Item("BisDatum").ToString() & " Daten gesendet wurde. Das VonDatum wird auf den " & dtAktueller & " gesetzt")
             Return dtAktueller
         End If

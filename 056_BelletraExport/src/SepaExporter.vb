@@ -1,6 +1,6 @@
 Imports Belletra.Abo.Daten
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
 Imports Belletra.Basis.Variables
 Imports Belletra.Faktura.Daten
 
@@ -43,7 +43,7 @@ Public Class SepaExporter
     Public Function LoadLastschriftFirmendaten() As SepaWriter.SepaDebitTransfer
 
         If UtilString.IsStringLeer(FirmenDaten.BIC) OrElse UtilString.IsStringLeer(FirmenDaten.IBAN) OrElse UtilString.IsStringLeer(FirmenDaten.KreditorIdentifier) Then
-            BelleTra.Basis.Forms.BelletraMsgBox.Show($"Unter Vorgabewerte ->Eigene Firmendaten ist keine IBAN, BIC oder der Kreditoridentifier eingetragen.{vbCrLf}Erstellung der SEPA-Bankdatei nicht möglich")
+            Quatero.Basis.Forms.EvrovanMsgBox.Show($"Unter Vorgabewerte ->Eigene Firmendaten ist keine IBAN, BIC oder der Kreditoridentifier eingetragen.{vbCrLf}Erstellung der SEPA-Bankdatei nicht möglich")
         End If
 
         LastschriftAusgang.CreationDate = Now
@@ -102,7 +102,7 @@ Public Class SepaExporter
 
         Dim testBankData As New BankeinzugChecker(Kopf)
         If testBankData.OK = False Then
-            BelleTra.Basis.Forms.BelletraMsgBox.Show($"Beim Schreiben der SEPA-Datei ist ein Fehler aufgetreten.{vbCrLf}{testBankData.Meldung}")
+            Quatero.Basis.Forms.EvrovanMsgBox.Show($"Beim Schreiben der SEPA-Datei ist ein Fehler aufgetreten.{vbCrLf}{testBankData.Meldung}")
             Return False
         End If
 

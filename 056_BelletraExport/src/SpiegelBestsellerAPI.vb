@@ -2,12 +2,12 @@ Imports System.Data
 Imports System.Text
 Imports Newtonsoft.Json
 Imports System.Web.Script.Serialization
-Imports Belletra.Basis
-Imports Belletra.Basis.App
+Imports Quatero.Basis
+Imports Quatero.Basis.App
 Imports Belletra.Basis.Variables
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Vorgaben
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Vorgaben
 
 ''' <summary>
 ''' Collects unsent till and invoice sales, merges them per code, writes a text file, uploads it by
@@ -35,7 +35,7 @@ Public Class SpiegelBestsellerAPI
         BestsellerListenHarenFTPPasswort = AES256Crypter.Entschlüsseln(VorgabeStr.GetVorgabewert("BestsellerListenHarenFTPPasswort"))
 
         If BestsellerListenHarenFTPServer = "" OrElse BestsellerListenHarenFTPBenutzer = "" OrElse BestsellerListenHarenFTPPasswort = "" Then
-            BelletraMsgBox.Show($"Einstellungen für Spiegel Bestseller Export nicht sauber hinterlegt.{vbNewLine}Bitte Einstellungen prüfen!{vbNewLine & vbNewLine}Export wird abgebrochen",, "Spiegel Bestseller Export")
+            EvrovanMsgBox.Show($"Einstellungen für Spiegel Bestseller Export nicht sauber hinterlegt.{vbNewLine}Bitte Einstellungen prüfen!{vbNewLine & vbNewLine}Export wird abgebrochen",, "Spiegel Bestseller Export")
             Return False
         End If
 

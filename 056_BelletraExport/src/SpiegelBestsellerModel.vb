@@ -1,5 +1,5 @@
 Imports System.Data
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 Partial Public Class SpiegelBestsellerModel
     Inherits BaseVerkaufsdatenModel

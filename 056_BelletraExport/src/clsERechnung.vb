@@ -1,10 +1,10 @@
 Imports System.Xml.Serialization
 Imports System.IO
 Imports System.Text
-Imports Belletra.Basis.App
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.App
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.Datenbank
 
 ''' <summary>
 ''' Builds one ebinterface 4p1 invoice by writing XML text straight to a stream. Nothing checks the

@@ -1,6 +1,6 @@
 Option Explicit On
 Imports Microsoft.Office.Interop
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Forms
 
 ''' <summary>
 ''' Exports a grid to Excel or to an OpenOffice Calc file; each method reports its own errors to
@@ -59,7 +59,7 @@ Public Class clsExcel
         Catch ex As Exception
             MsgBox(ex.Message)
             MsgBox(ex.StackTrace)
-            BelletraMsgBox.Show("Fehler beim Übertragen der Daten nach Excel! Bitte informieren Sie den Belletra Support." & vbCrLf & ex.Message, BelletraMsgBoxStyle.OkOnly, "Fehler")
+            EvrovanMsgBox.Show("Fehler beim Übertragen der Daten nach Excel! Bitte informieren Sie den Belletra Support." & vbCrLf & ex.Message, EvrovanMsgBoxStyle.ButtonOKOnly, "Fehler")
             Return False
         End Try
     End Function
@@ -71,13 +71,13 @@ Public Class clsExcel
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Function dgvToSpreadSheet(dgv As DataGridView) As Boolean
-        Dim result As BelletraMsgBoxResult
-        result = BelletraMsgBox.Show("Soll der Export nach Excel oder OpenOffice erfolgen?", BelletraMsgBoxStyle.YesNo, "Excel", "OpenOffice",
+        Dim result As EvrovanMsgBoxResult
+        result = EvrovanMsgBox.Show("Soll der Export nach Excel oder OpenOffice erfolgen?", EvrovanMsgBoxStyle.ButtonYesNo, "Excel", "OpenOffice",
                                     "clsExcel", "Exportauswahl")
 
         ' The second button is labelled OpenOffice and returns No; every other result goes to
         ' Excel.
-        If result = BelletraMsgBoxResult.No Then
+        If result = EvrovanMsgBoxResult.EvrovanNo Then
             Return dgvToOpenOfficeCalc(dgv)
         Else
             Return dgvToExcel(dgv)

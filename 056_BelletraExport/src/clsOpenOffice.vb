@@ -1,6 +1,6 @@
 Option Explicit On
 
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 Public Class clsOpenOffice
 

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmeRechnung
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -28,10 +28,10 @@ Partial Class frmeRechnung
         Me.Label3 = New System.Windows.Forms.Label()
         Me.txt_eRechnung = New System.Windows.Forms.TextBox()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.cmd_ChoseAttachment1 = New Belletra.Basis.Controls.BelletraButton()
+        Me.cmd_ChoseAttachment1 = New Quatero.Controls.EvrovanButton()
         Me.txt_Attachment1 = New System.Windows.Forms.TextBox()
         Me.Label5 = New System.Windows.Forms.Label()
-        Me.cmd_eRechnungSenden = New Belletra.Basis.Controls.BelletraButton()
+        Me.cmd_eRechnungSenden = New Quatero.Controls.EvrovanButton()
         Me.lblVorgangsNr = New System.Windows.Forms.Label()
         Me.lblRechnungsNr = New System.Windows.Forms.Label()
         Me.lblLieferscheinNr = New System.Windows.Forms.Label()
@@ -39,7 +39,7 @@ Partial Class frmeRechnung
         Me.Label7 = New System.Windows.Forms.Label()
         Me.lblAnzahlPositionen = New System.Windows.Forms.Label()
         Me.Label9 = New System.Windows.Forms.Label()
-        Me.cmd_ChoseAttachment2 = New Belletra.Basis.Controls.BelletraButton()
+        Me.cmd_ChoseAttachment2 = New Quatero.Controls.EvrovanButton()
         Me.txt_Attachment2 = New System.Windows.Forms.TextBox()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
@@ -116,9 +116,9 @@ Partial Class frmeRechnung
         Me.cmd_ChoseAttachment1.Belletra_BorderRadius = 0
         Me.cmd_ChoseAttachment1.Belletra_BorderSize = 1
         Me.cmd_ChoseAttachment1.Belletra_UseCustomFlatDesign = False
-        Me.cmd_ChoseAttachment1.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Autosize
-        Me.cmd_ChoseAttachment1.BelletraClickOnEnter = False
-        Me.cmd_ChoseAttachment1.BelletraImageKey = "Speichern"
+        Me.cmd_ChoseAttachment1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Autosize
+        Me.cmd_ChoseAttachment1.EvrovanClickOnEnter = False
+        Me.cmd_ChoseAttachment1.EvrovanImageKey = "Speichern"
         '
         'txt_Attachment1
         '
@@ -162,9 +162,9 @@ Partial Class frmeRechnung
         Me.cmd_eRechnungSenden.Belletra_BorderRadius = 0
         Me.cmd_eRechnungSenden.Belletra_BorderSize = 1
         Me.cmd_eRechnungSenden.Belletra_UseCustomFlatDesign = False
-        Me.cmd_eRechnungSenden.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Autosize
-        Me.cmd_eRechnungSenden.BelletraClickOnEnter = False
-        Me.cmd_eRechnungSenden.BelletraImageKey = "Speichern"
+        Me.cmd_eRechnungSenden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Autosize
+        Me.cmd_eRechnungSenden.EvrovanClickOnEnter = False
+        Me.cmd_eRechnungSenden.EvrovanImageKey = "Speichern"
         '
         'lblVorgangsNr
         '
@@ -256,9 +256,9 @@ Partial Class frmeRechnung
         Me.cmd_ChoseAttachment2.Belletra_BorderRadius = 0
         Me.cmd_ChoseAttachment2.Belletra_BorderSize = 1
         Me.cmd_ChoseAttachment2.Belletra_UseCustomFlatDesign = False
-        Me.cmd_ChoseAttachment2.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Autosize
-        Me.cmd_ChoseAttachment2.BelletraClickOnEnter = False
-        Me.cmd_ChoseAttachment2.BelletraImageKey = "Speichern"
+        Me.cmd_ChoseAttachment2.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Autosize
+        Me.cmd_ChoseAttachment2.EvrovanClickOnEnter = False
+        Me.cmd_ChoseAttachment2.EvrovanImageKey = "Speichern"
         '
         'txt_Attachment2
         '
@@ -321,8 +321,8 @@ Partial Class frmeRechnung
         Me.Name = "frmeRechnung"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "eRechnung senden"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.ResumeLayout(False)
@@ -335,10 +335,10 @@ Partial Class frmeRechnung
     Friend WithEvents Label3 As Label
     Friend WithEvents txt_eRechnung As TextBox
     Friend WithEvents Label4 As Label
-    Friend WithEvents cmd_ChoseAttachment1 As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents cmd_ChoseAttachment1 As Quatero.Controls.EvrovanButton
     Friend WithEvents txt_Attachment1 As TextBox
     Friend WithEvents Label5 As Label
-    Friend WithEvents cmd_eRechnungSenden As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents cmd_eRechnungSenden As Quatero.Controls.EvrovanButton
     Friend WithEvents lblVorgangsNr As Label
     Friend WithEvents lblRechnungsNr As Label
     Friend WithEvents lblLieferscheinNr As Label
@@ -346,7 +346,7 @@ Partial Class frmeRechnung
     Friend WithEvents Label7 As Label
     Friend WithEvents lblAnzahlPositionen As Label
     Friend WithEvents Label9 As Label
-    Friend WithEvents cmd_ChoseAttachment2 As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents cmd_ChoseAttachment2 As Quatero.Controls.EvrovanButton
     Friend WithEvents txt_Attachment2 As TextBox
     Friend WithEvents Label10 As Label
     Friend WithEvents GroupBox1 As GroupBox

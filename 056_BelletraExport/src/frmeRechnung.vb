@@ -1,7 +1,7 @@
 Imports System.IO
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.Vorgaben
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.Vorgaben
 Imports Belletra.Export.eRechnung
 Imports Belletra.Export.eRechnung.USP_AT_WS
 
@@ -56,7 +56,7 @@ Public Class frmeRechnung
 
 
     Private Function eRechnungAbsenden() As Boolean
-        If BelletraMsgBox.Show("Soll die eRechnung nun elektronisch an den Bund übertragen werden?", BelletraMsgBoxStyle.OkCancel,
+        If EvrovanMsgBox.Show("Soll die eRechnung nun elektronisch an den Bund übertragen werden?", EvrovanMsgBoxStyle.OkCancel,
                             "eRechnung jetzt übertragen", "eRechnung nicht übertragen", "") Then
             Dim IW As USP_AT_WS.DeliveryType
             IW = getDeliverInvoice(txt_eRechnung.Text, lstRechnung)
@@ -114,9 +114,9 @@ Public Class frmeRechnung
         ' The customer only gets a BCC of the confirmation if the first address has an email and
         ' the user agrees.
         If lstRechnung(0).Adressen(0).eMail IsNot Nothing AndAlso lstRechnung(0).Adressen(0).eMail <> "" Then
-            If BelletraMsgBox.Show("Soll die Bestätigungs-Email auch an die Email-Adresse des Kunden versendet werden?", BelletraMsgBoxStyle.YesNo,
+            If EvrovanMsgBox.Show("Soll die Bestätigungs-Email auch an die Email-Adresse des Kunden versendet werden?", EvrovanMsgBoxStyle.ButtonYesNo,
                                                                             "Bestätigungsmail an Kunden versenden",
-                                                                            "Kunde braucht keine Bestätigungs-Email", "Email senden?") = BelletraMsgBoxResult.Yes Then
+                                                                            "Kunde braucht keine Bestätigungs-Email", "Email senden?") = EvrovanMsgBoxResult.EvrovanYes Then
                 Emailsettings.ResponseEmailBCC = {lstRechnung(0).Adressen(0).eMail}
             End If
         End If

@@ -1,8 +1,8 @@
-Imports Belletra.Basis.Controls
+Imports Quatero.Controls
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AllgemeinTabellenDatenÄndern
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -27,11 +27,11 @@ Partial Class AllgemeinTabellenDatenÄndern
         components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(AllgemeinTabellenDatenÄndern))
         Me.grdVerlage = New System.Windows.Forms.DataGridView()
-        Me.bNavEAN = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavEAN = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.BindingNavigatorDeleteItem = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.BelletraSmallToolStripButton1 = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
+        Me.BindingNavigatorDeleteItem = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.BelletraSmallToolStripButton1 = New Quatero.Controls.EvrovanSmallToolStripButton()
         CType(Me.grdVerlage, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.bNavEAN, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.bNavEAN.SuspendLayout()
@@ -91,7 +91,7 @@ Partial Class AllgemeinTabellenDatenÄndern
         Me.BindingNavigatorDeleteItem.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.BindingNavigatorDeleteItem.Name = "BindingNavigatorDeleteItem"
         Me.BindingNavigatorDeleteItem.Size = New System.Drawing.Size(23, 22)
-        Me.BindingNavigatorDeleteItem.BelletraImageKey = "Minus"
+        Me.BindingNavigatorDeleteItem.EvrovanImageKey = "Minus"
         Me.BindingNavigatorDeleteItem.Text = "BelletraSmallToolStripButton1"
         '
         'BelletraSmallToolStripButton1
@@ -102,7 +102,7 @@ Partial Class AllgemeinTabellenDatenÄndern
         Me.BelletraSmallToolStripButton1.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.BelletraSmallToolStripButton1.Name = "BelletraSmallToolStripButton1"
         Me.BelletraSmallToolStripButton1.Size = New System.Drawing.Size(23, 22)
-        Me.BelletraSmallToolStripButton1.BelletraImageKey = "Speichern"
+        Me.BelletraSmallToolStripButton1.EvrovanImageKey = "Speichern"
         Me.BelletraSmallToolStripButton1.Text = "BelletraSmallToolStripButton1"
         '
         'AllgemeinTabellenDatenÄndern
@@ -113,8 +113,8 @@ Partial Class AllgemeinTabellenDatenÄndern
         Me.Controls.Add(Me.bNavEAN)
         Me.Controls.Add(Me.grdVerlage)
         Me.Name = "ArtikelDetailsVerlagHistory"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.Text = "ArtikelDetailsVerlagHistory"
         CType(Me.grdVerlage, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.bNavEAN, System.ComponentModel.ISupportInitialize).EndInit()
@@ -125,9 +125,9 @@ Partial Class AllgemeinTabellenDatenÄndern
     End Sub
 
     Friend WithEvents grdVerlage As DataGridView
-    Friend WithEvents bNavEAN As BelletraBindingNavigator
+    Friend WithEvents bNavEAN As EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As ToolStripSeparator
-    Friend WithEvents BindingNavigatorDeleteItem As BelletraSmallToolStripButton
-    Friend WithEvents BelletraSmallToolStripButton1 As BelletraSmallToolStripButton
+    Friend WithEvents BindingNavigatorDeleteItem As EvrovanSmallToolStripButton
+    Friend WithEvents BelletraSmallToolStripButton1 As EvrovanSmallToolStripButton
 End Class

@@ -1,6 +1,6 @@
-Imports Belletra.Basis.Controls
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Forms
+Imports Quatero.Controls
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Forms
 
 Public Class AllgemeinTabellenDatenÄndern
     ''' <summary>
@@ -47,7 +47,7 @@ Public Class AllgemeinTabellenDatenÄndern
             ' refused with a message and clears the query.
             If value <> "" Then
                 If value.Substring(0, "UPDATE".Length) = "UPDATE" Or value.Substring(0, "DELETE".Length) = "DELETE" Then
-                    BelletraMsgBox.Show("Es können nur Abfragen benutzt werden")
+                    EvrovanMsgBox.Show("Es können nur Abfragen benutzt werden")
                     m_SQLAbfrage = ""
                 Else
                     m_SQLAbfrage = value
@@ -73,7 +73,7 @@ Public Class AllgemeinTabellenDatenÄndern
         Dim x As DataTable = m_SqlRe.DataTable.GetChanges
         If x IsNot Nothing Then
             If x.Rows.Count > 0 Then
-                If BelletraMsgBox.Show("Sollen die Änderungen gespeichert werden?", CType(21114, BelletraMsgBoxStyle), "Speichern", "Nicht speichern", "Offene Änderungen speichern") = BelletraMsgBoxResult.Yes Then
+                If EvrovanMsgBox.Show("Sollen die Änderungen gespeichert werden?", CType(21114, EvrovanMsgBoxStyle), "Speichern", "Nicht speichern", "Offene Änderungen speichern") = EvrovanMsgBoxResult.EvrovanYes Then
                     m_SqlRe.SaveChanges()
                 End If
             End If

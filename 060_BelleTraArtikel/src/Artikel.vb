@@ -1,9 +1,9 @@
 Imports System.Data.OleDb
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.App
-Imports Belletra.Basis.Controls
-Imports Belletra.Basis.Vorgaben
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.App
+Imports Quatero.Controls
+Imports Quatero.Basis.Vorgaben
 
 Imports BelleTra.Artikel.Allgemein.ArtikelConnect
 Imports System.IO
@@ -12,7 +12,7 @@ Imports Belletra.Bestellbuch.Access
 Imports BelleTra.Bestellbuch
 Imports BelleTra.Kasse
 Imports BelleTra.Kunden
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 
 ''' <summary>
 ''' Das Artikel Objekt zum Anlegen , Bearbeiten und nachlesen aus der DB
@@ -209,7 +209,7 @@ Public Class Artikel
     ''' <param name="FeldMenge2"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Shared Function GridSelektierteZeilenSummieren(ByVal grd As BelletraDataGridView, ByVal Feld As String, Optional ByVal FeldMenge As String = "", Optional ByVal FeldMenge2 As String = "") As String
+    Public Shared Function GridSelektierteZeilenSummieren(ByVal grd As EvrovanDataGridView, ByVal Feld As String, Optional ByVal FeldMenge As String = "", Optional ByVal FeldMenge2 As String = "") As String
         Try
             GridSelektierteZeilenSummieren = 0
             Dim nSumme As Double = 0
@@ -327,7 +327,7 @@ Public Class Artikel
 
             Return True
         Catch ex As Exception
-            BelletraErrorBox.Show("Artikel", "KopierenDokumente", ex.Message)
+            EvrovanErrorBox.Show("Artikel", "KopierenDokumente", ex.Message)
             Return False
         End Try
     End Function
@@ -357,12 +357,12 @@ Public Class Artikel
         If isAccessAktiv() Then
             ActivateAccess()
             Try
-                Belletra.Basis.App.AccessApplication.Run("ArtikelEtikettDirektDrucken", ArtikelIdent)
+                Quatero.Basis.App.AccessApplication.Run("ArtikelEtikettDirektDrucken", ArtikelIdent)
             Catch ex As Exception
 
             End Try
         Else
-            Dim frm As New BelletraWpfAccessAufruf
+            Dim frm As New EvrovanWpfAccessAufruf
             ' Only the procedure name and the ident vary; the trailing arguments repeat one fixed
             ' string.
             frm.RunFunctionWithArgs("ArtikelEtikettDirektDrucken", ArtikelIdent, "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚")
@@ -378,7 +378,7 @@ Public Class Artikel
         EtikettenPrint.ShowDialog()
 
         ' Frage Löschung Druckstapel 
-        If BelletraMsgBox.Show("Soll der Druckstapel gelöscht werden", Belletra.Basis.Forms.BelletraMsgBoxStyle.YesNo, "Druckstapel löschen", "Druckstapel nicht löschen", "Druckstapel löschen") = BelletraMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Soll der Druckstapel gelöscht werden", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Druckstapel löschen", "Druckstapel nicht löschen", "Druckstapel löschen") = EvrovanMsgBoxResult.EvrovanYes Then
             ' löschen
             SqlConnector.RunSql("DELETE FROM Artikel_DruckStapel")
         End If
@@ -413,12 +413,12 @@ Public Class Artikel
             ActivateAccess()
             Try
                 ' Lieferant is passed as its numeric enum value, 1 to 4.
-                Belletra.Basis.App.AccessApplication.Run("COM_SofortanfrageAufrufen", Lieferant, ArtikelIdent)
+                Quatero.Basis.App.AccessApplication.Run("COM_SofortanfrageAufrufen", Lieferant, ArtikelIdent)
             Catch ex As Exception
 
             End Try
         Else
-            Dim frm As New BelletraWpfAccessAufruf
+            Dim frm As New EvrovanWpfAccessAufruf
             frm.RunFunctionWithArgs("COM_SofortanfrageAufrufen", Lieferant, ArtikelIdent, "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚")
         End If
     End Sub

@@ -1,5 +1,5 @@
-Imports Belletra.Basis.Registry
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Registry
+Imports Quatero.Basis.Datentypen
 Public Class ArtikelAnzeigeSpeicher
 
 	Private m_AnzeigeOption As ArtikelAnzeigeOption

@@ -1,13 +1,13 @@
 Imports System.ComponentModel
 Imports System.Threading
-Imports Belletra.Basis
-Imports Belletra.Basis.App
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis
+Imports Quatero.Basis.App
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.Registry
 Imports Belletra.Basis.Variables
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.WPF
 Imports BelleTra.Artikel.Allgemein
 Imports BelleTra.Artikel.Allgemein.ArtikelConnect
 Imports LiBraSBiblio
@@ -2093,7 +2093,7 @@ Public Class ArtikelBaum
     Protected Sub popUp_Löschen_Click(ByVal sender As Object, ByVal e As EventArgs)
         If m_selArtikel Is Nothing Then Exit Sub
 
-        If BelletraMsgBox.Show("Artikel " & CStr(m_selArtikel.ArtikelIdent) & " wirklich löschen?", BelletraMsgBoxStyle.JaNeinAbfrage, "Löschen", "Nicht löschen", "Artikel", "ArtikelLöschen", "Bestätigung") = BelletraMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Artikel " & CStr(m_selArtikel.ArtikelIdent) & " wirklich löschen?", EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Nicht löschen", "Artikel", "ArtikelLöschen", "Bestätigung") = EvrovanMsgBoxResult.EvrovanYes Then
             If m_selArtikel.Löschen() Then
                 m_ArtikelMain.SubFormHolderKopf.SubForm = Nothing
                 m_ArtikelMain.SubFormHolderMain.SubForm = Nothing
@@ -2182,7 +2182,7 @@ Public Class ArtikelBaum
     Public Sub Löschen()
         If m_selArtikel Is Nothing Then Exit Sub
 
-        If BelletraMsgBox.Show("Artikel " & m_selArtikel.ISBN & " wirklich löschen?", BelletraMsgBoxStyle.JaNeinAbfrage, "Löschen", "Nicht löschen", "Artikel", "ArtikelLöschen", "Bestätigung") = BelletraMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Artikel " & m_selArtikel.ISBN & " wirklich löschen?", EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Nicht löschen", "Artikel", "ArtikelLöschen", "Bestätigung") = EvrovanMsgBoxResult.EvrovanYes Then
             If m_selArtikel.Löschen() Then
                 m_ArtikelMain.SubFormHolderKopf.SubForm = Nothing
                 m_ArtikelMain.SubFormHolderMain.SubForm = Nothing
@@ -2203,7 +2203,7 @@ Public Class ArtikelBaum
             Catch ex As Exception
             End Try
         Else
-            Dim tmpAccessAufruf As New BelletraWpfAccessAufruf
+            Dim tmpAccessAufruf As New EvrovanWpfAccessAufruf
             tmpAccessAufruf.RunFunctionWithArgs("ShowResevierungenZu", UtilString.NZ(m_selArtikel.ArtikelIdent), 0, _
                                                 "╚", "╚", "╚", "╚", "╚", "╚", "╚", _
                                                 "╚", "╚", "╚", "╚", "╚", "╚", "╚", _

@@ -20,7 +20,7 @@ Public Class ArtikelBestellen
         ' A given VorgangNr is kept only if that supplier order has status "AO". A missing row or
         ' a null status reads as "", so the number is reset to 0 and no delivery note is prepared.
         If AufrufVorgangNr > 0 Then
-            Dim sStat As String = Belletra.Basis.Datentypen.UtilString.NZ(Belletra.Basis.Datenbank.SQLConnect.DLookUp("Status", "Artikel_LieferantBestellungen", $"VorgangNr={AufrufVorgangNr.ToString()}"), "")
+            Dim sStat As String = Quatero.Basis.Datentypen.UtilString.NZ(Quatero.Basis.Datenbank.SQLConnect.DLookUp("Status", "Artikel_LieferantBestellungen", $"VorgangNr={AufrufVorgangNr.ToString()}"), "")
             If sStat <> "AO" Then
                 AufrufVorgangNr = 0
             End If
@@ -30,13 +30,13 @@ Public Class ArtikelBestellen
         ' Declining either warning returns False before any ordering screen opens. An inactive
         ' article can still be ordered after confirmation.
         If objArtikel.isAboArtikel Then
-            If Belletra.Basis.Forms.BelletraMsgBox.Show("Achtung: Dies ist ein Abo / Fortsetzungs Artikel. Möchten Sie die Bestellung fortsetzen?", Belletra.Basis.Forms.BelletraMsgBoxStyle.YesNo, "Bestellung fortsetzen", "Bestellung abbrechen", "ArtikelBestellen", "", "Bestellung fortseten") = Belletra.Basis.Forms.BelletraMsgBoxResult.No Then
+            If Quatero.Basis.Forms.EvrovanMsgBox.Show("Achtung: Dies ist ein Abo / Fortsetzungs Artikel. Möchten Sie die Bestellung fortsetzen?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Bestellung fortsetzen", "Bestellung abbrechen", "ArtikelBestellen", "", "Bestellung fortseten") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanNo Then
                 Return False
             End If
         End If
         If objArtikel.isArtikelDeaktiv Then
             'Deaktiv, warnen aber trotz allem Bestellen
-            If Belletra.Basis.Forms.BelletraMsgBox.Show("Dieser Artikel wurde als inaktiv markiert. Soll er trotzdem bestellt werden?", Belletra.Basis.Forms.BelletraMsgBoxStyle.YesNo, "Inaktiven Artikel trotzdem bestellen", "Nicht bestellen", "ArtikelBestellen", "", "Inaktiver Artikel") = Belletra.Basis.Forms.BelletraMsgBoxResult.No Then
+            If Quatero.Basis.Forms.EvrovanMsgBox.Show("Dieser Artikel wurde als inaktiv markiert. Soll er trotzdem bestellt werden?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Inaktiven Artikel trotzdem bestellen", "Nicht bestellen", "ArtikelBestellen", "", "Inaktiver Artikel") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanNo Then
                 Return False
             End If
         End If
@@ -46,17 +46,17 @@ Public Class ArtikelBestellen
             ArtikelConnect.ActivateAccess()
             ' Application.Run passes arguments by position, so this order must match the parameter
             ' list of CallArtikelBestellen. The same order is used in the desktop call below.
-            Belletra.Basis.App.AccessApplication.Run("CallArtikelBestellen", Artikelident, AufrufLieferantNr, AufrufVorgangNr, StapelReservierungProStück, Menge, AboArtikel, Abholername, FürReservierungBestellen, AufKeinenFallInBestellStapel)
+            Quatero.Basis.App.AccessApplication.Run("CallArtikelBestellen", Artikelident, AufrufLieferantNr, AufrufVorgangNr, StapelReservierungProStück, Menge, AboArtikel, Abholername, FürReservierungBestellen, AufKeinenFallInBestellStapel)
 
             ' If the dialog was cancelled, the stacked reservations staged under this ProgID are
             ' deleted. Otherwise they would be left behind. Single quotes are doubled so the
             ' ProgID stays inside the SQL literal.
-            If Belletra.Basis.App.AccessApplication.Run("BestPosBearb_Canceled") = True Then
+            If Quatero.Basis.App.AccessApplication.Run("BestPosBearb_Canceled") = True Then
                 ArtikelConnect.SqlConnector.RunSql("DELETE FROM L_SQL_ArtikelStapelReservierung_Neu WHERE ProgID='" + Replace(GlobalVar.ProgID, "'", "''") + "'", True, True, 30)
             End If
         Else
             'Function aufrufen, die unter Belletra.Basis.WPF nach einem Wert sucht, der die zu öffnende Form beinhaltet und ansonsten festlegt, was zu tun ist.
-            Dim objAufruf As New Belletra.Basis.WPF.BelletraWpfAccessAufruf
+            Dim objAufruf As New Quatero.Basis.WPF.EvrovanWpfAccessAufruf
             objAufruf.RunFunctionWithArgs("CallArtikelBestellen", Artikelident, AufrufLieferantNr, AufrufVorgangNr, StapelReservierungProStück, Menge, AboArtikel, Abholername, FürReservierungBestellen, AufKeinenFallInBestellStapel)
 
             ' The cancel flag can come back as text. "WAHR" becomes "1" and "FALSE" becomes "0" so
@@ -89,13 +89,13 @@ Public Class ArtikelBestellen
         ' screen.
         Dim objArtikel As New Artikel(Artikelident)
         If objArtikel.isAboArtikel Then
-            If Belletra.Basis.Forms.BelletraMsgBox.Show("Achtung: Dies ist ein Abo / Fortsetzungs Artikel. Möchten Sie die Bestellung fortsetzen?", Belletra.Basis.Forms.BelletraMsgBoxStyle.YesNo, "Bestellung fortsetzen", "Bestellung abbrechen", "ArtikelBestellen", "", "Bestellung fortseten") = Belletra.Basis.Forms.BelletraMsgBoxResult.No Then
+            If Quatero.Basis.Forms.EvrovanMsgBox.Show("Achtung: Dies ist ein Abo / Fortsetzungs Artikel. Möchten Sie die Bestellung fortsetzen?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Bestellung fortsetzen", "Bestellung abbrechen", "ArtikelBestellen", "", "Bestellung fortseten") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanNo Then
                 Return
             End If
         End If
         If objArtikel.isArtikelDeaktiv Then
             'Deaktiv, warnen aber trotz allem Bestellen
-            If Belletra.Basis.Forms.BelletraMsgBox.Show("Dieser Artikel wurde als inaktiv markiert. Soll er trotzdem bestellt werden?", Belletra.Basis.Forms.BelletraMsgBoxStyle.YesNo, "Inaktiven Artikel trotzdem bestellen", "Nicht bestellen", "ArtikelBestellen", "", "Inaktiver Artikel") = Belletra.Basis.Forms.BelletraMsgBoxResult.No Then
+            If Quatero.Basis.Forms.EvrovanMsgBox.Show("Dieser Artikel wurde als inaktiv markiert. Soll er trotzdem bestellt werden?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Inaktiven Artikel trotzdem bestellen", "Nicht bestellen", "ArtikelBestellen", "", "Inaktiver Artikel") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanNo Then
                 Return
             End If
         End If
@@ -103,10 +103,10 @@ Public Class ArtikelBestellen
         If ArtikelConnect.isAccessAktiv Then
             'einfach die Funktion ausführen
             ArtikelConnect.ActivateAccess()
-            Belletra.Basis.App.AccessApplication.Run("CallReservierungStart", objArtikel.ArtikelIdent)
+            Quatero.Basis.App.AccessApplication.Run("CallReservierungStart", objArtikel.ArtikelIdent)
         Else
             'Function aufrufen, die unter Belletra.Basis.WPF nach einem Wert sucht, der die zu öffnende Form beinhaltet und ansonsten festlegt, was zu tun ist.
-            Dim objAufruf As New Belletra.Basis.WPF.BelletraWpfAccessAufruf
+            Dim objAufruf As New Quatero.Basis.WPF.EvrovanWpfAccessAufruf
             objAufruf.RunFunctionWithArgs("CallReservierungStart", objArtikel.ArtikelIdent)
         End If
     End Sub
@@ -138,7 +138,7 @@ Public Class ArtikelBestellen
         If tblFilialBestWeiterleitung.Count > 0 Then
             ' Only the answer compared with 6 deletes the old rows. Any other answer returns with
             ' nothing changed.
-            If Belletra.Basis.Forms.BelletraMsgBox.Show($"Es sind noch Daten in der Bestellvorschlagsliste enthalten.{vbCrLf}Alte Daten löschen und fortfahren oder abbrechen?", Belletra.Basis.Forms.BelletraMsgBoxStyle.YesNo, "vorhandene Daten löschen", "nicht löschen und abbrechen", "ArtikelBestellen", "", "FiliaBest_Weiterleitung leeren") = 6 Then
+            If Quatero.Basis.Forms.EvrovanMsgBox.Show($"Es sind noch Daten in der Bestellvorschlagsliste enthalten.{vbCrLf}Alte Daten löschen und fortfahren oder abbrechen?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "vorhandene Daten löschen", "nicht löschen und abbrechen", "ArtikelBestellen", "", "FiliaBest_Weiterleitung leeren") = 6 Then
                 For Each row As Belletra.Basis.tbl_Artikel_FilialBest_Weiterleitung.Artikel_FilialBest_WeiterleitungRow In tblFilialBestWeiterleitung
                     row.Delete()
                 Next
@@ -165,7 +165,7 @@ Public Class ArtikelBestellen
                 If FilialBestellPos.LieferantNr > 0 Then
                     tblAdressenLieferanten.DefaultView.RowFilter = $"Nummer={FilialBestellPos.LieferantNr}"
                     If tblAdressenLieferanten.DefaultView.Count > 0 Then
-                        bestVerlagsauslieferung = Belletra.Basis.Datentypen.UtilBool.NZ(tblAdressenLieferanten.DefaultView(0)("Bestell_Verlagsauslieferung"), False)
+                        bestVerlagsauslieferung = Quatero.Basis.Datentypen.UtilBool.NZ(tblAdressenLieferanten.DefaultView(0)("Bestell_Verlagsauslieferung"), False)
                     End If
                 End If
 
@@ -178,7 +178,7 @@ Public Class ArtikelBestellen
         ' A single Update writes all new rows. The screen opened next picks them up by ProgID.
         daFilialBestWeiterleitung.Update(tblFilialBestWeiterleitung)
 
-        Dim objAufruf As New Belletra.Basis.WPF.BelletraWpfAccessAufruf
+        Dim objAufruf As New Quatero.Basis.WPF.EvrovanWpfAccessAufruf
         objAufruf.RunFunctionWithArgs("FilialBest_AlsBestellungBearbeiten")
         objAufruf = Nothing
     End Sub
@@ -212,7 +212,7 @@ Public Class ArtikelBestellen
             Else
                 'versuchen wir ggf. den HauptLieferanten Vorzugeben
                 Try
-                    Dim tLieferantNr As Long = Belletra.Basis.Datentypen.UtilLong.NZ(Belletra.Basis.Datenbank.SQLConnect.GetOneValue($"SELECT LieferantNr FROM [Artikel Einkauf] WHERE (HauptLieferant=-1) AND Artikelident={Artikelident}", False), 0)
+                    Dim tLieferantNr As Long = Quatero.Basis.Datentypen.UtilLong.NZ(Quatero.Basis.Datenbank.SQLConnect.GetOneValue($"SELECT LieferantNr FROM [Artikel Einkauf] WHERE (HauptLieferant=-1) AND Artikelident={Artikelident}", False), 0)
                     If tLieferantNr > 0 Then
                         .LieferantNr = tLieferantNr
                     Else
@@ -241,7 +241,7 @@ Public Class ArtikelBestellen
             ' These options come from the LieferantNr parameter, not from the main supplier chosen
             ' above. They overwrite the VersandArt, Adressat and VerlagBest values set earlier.
             If BestellOptionenVonLieferantNeuÜbernehmen Then
-                Dim tblAdr As DataTable = Belletra.Basis.Datenbank.SQLConnect.GetData($"SELECT VersandArt,BAG,Versandbedingung,Bestell_Verlagsauslieferung,Vormerken  FROM Adressen WHERE Gruppe={CType(Adressen.AdrGruppe.Lieferanten, Integer)} AND Nummer={LieferantNr}", False)
+                Dim tblAdr As DataTable = Quatero.Basis.Datenbank.SQLConnect.GetData($"SELECT VersandArt,BAG,Versandbedingung,Bestell_Verlagsauslieferung,Vormerken  FROM Adressen WHERE Gruppe={CType(Adressen.AdrGruppe.Lieferanten, Integer)} AND Nummer={LieferantNr}", False)
                 If tblAdr.Rows.Count > 0 Then
                     Dim oVsArt = tblAdr.Rows(0)("VersandArt")
                     Dim oAdrVorgabe = tblAdr.Rows(0)("BAG")
@@ -263,11 +263,11 @@ Public Class ArtikelBestellen
 
                     .VersandArt = iVersandArt
                     ' A null BAG gives Adressat 0, even if a positive Adressat was passed in.
-                    .Adressat = Belletra.Basis.Datentypen.UtilInt.NZ(oAdrVorgabe, 0)
-                    .VerlagBest = Belletra.Basis.Datentypen.UtilBool.NZ(oBestVerlagsauslieferung, False)
+                    .Adressat = Quatero.Basis.Datentypen.UtilInt.NZ(oAdrVorgabe, 0)
+                    .VerlagBest = Quatero.Basis.Datentypen.UtilBool.NZ(oBestVerlagsauslieferung, False)
                     ' Vormerken is combined with OR, so a True from the caller is never cleared by
                     ' the supplier setting.
-                    .Vormerken = Vormerken OrElse Belletra.Basis.Datentypen.UtilBool.NZ(oAdrVormerken, False)
+                    .Vormerken = Vormerken OrElse Quatero.Basis.Datentypen.UtilBool.NZ(oAdrVormerken, False)
                 End If
             End If
             .UnserZeichen = UnserZeichen

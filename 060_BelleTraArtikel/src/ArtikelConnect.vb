@@ -6,18 +6,18 @@ Imports BelleTra.Artikel.Allgemein.ArtikelConnect.ArtikelMain
 Imports LiBraSBiblio.modString
 Imports LiBraSBiblio.modArtikel
 Imports lorreZo.Microsoft.Wiki.LiBraS
-Imports BelleTra.Basis.Globals
-Imports BelleTra.Basis.Datenbank
-Imports BelleTra.Basis.Forms
-Imports BelleTra.Basis.Datentypen
+Imports Quatero.Basis.Globals
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.Datentypen
 Imports BelleTra.Basis.Menu
 Imports BelleTra.Basis.Eingabe.Eingabe
 Imports System.Data.OleDb
 Imports System.Data.SqlClient
-Imports BelleTra.Basis
-Imports BelleTra.Basis.Registry
+Imports Quatero.Basis
+Imports Quatero.Basis.Registry
 Imports BelleTra.Basis.ComInterop
-Imports BelleTra.Basis.Globals.Help
+Imports Quatero.Basis.Globals.Help
 
 Public Class ArtikelConnect
     Inherits Allgemein.ArtikelConnect

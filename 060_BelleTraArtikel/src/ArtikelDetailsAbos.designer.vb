@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelDetailsAbos
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -23,36 +23,36 @@ Partial Class ArtikelDetailsAbos
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         components = New ComponentModel.Container
-        Dim EDITABOS_5 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
-        Dim EDITABOS_6 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
-        Dim EDITABOS_7 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
-        Dim EDITABOS_8 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
-        Dim EDITABOS_9 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
-        Dim EDITABOS_10 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
-        Dim EDITABOS_11 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
-        Dim EDITABOS_12 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
-        Dim EDITABOS_13 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
+        Dim EDITABOS_5 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
+        Dim EDITABOS_6 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
+        Dim EDITABOS_7 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
+        Dim EDITABOS_8 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
+        Dim EDITABOS_9 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
+        Dim EDITABOS_10 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
+        Dim EDITABOS_11 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
+        Dim EDITABOS_12 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
+        Dim EDITABOS_13 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ArtikelDetailsAbos))
-        Dim EDITABOS_POSITIONEN_14 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
-        Dim EDITABOS_POSITIONEN_15 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
-        Dim EDITABOS_POSITIONEN_16 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
-        Dim EDITABOS_POSITIONEN_17 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
-        Dim EDITABOS_POSITIONEN_18 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
-        Dim EDITABOS_POSITIONEN_19 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
-        Dim EDITABOS_POSITIONEN_20 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
-        Dim EDITABOS_POSITIONEN_21 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
+        Dim EDITABOS_POSITIONEN_14 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
+        Dim EDITABOS_POSITIONEN_15 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
+        Dim EDITABOS_POSITIONEN_16 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
+        Dim EDITABOS_POSITIONEN_17 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
+        Dim EDITABOS_POSITIONEN_18 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
+        Dim EDITABOS_POSITIONEN_19 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
+        Dim EDITABOS_POSITIONEN_20 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
+        Dim EDITABOS_POSITIONEN_21 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
         GroupBox2 = New GroupBox
-        splitRechnungen = New Belletra.Controls.BelletraSplitContainer
+        splitRechnungen = New Quatero.Controls.EvrovanSplitContainer
         btnEnabledStatus = New Button
-        grdAbos = New Belletra.Basis.Controls.BelletraDataGridView
-        bNavAbo = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        grdAbos = New Quatero.Controls.EvrovanDataGridView
+        bNavAbo = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         BindingNavigatorCountItem = New ToolStripLabel
         BindingNavigatorSeparator2 = New ToolStripSeparator
-        btnNext = New Belletra.Basis.Controls.BelletraButton
-        cmd_OpenRechnung = New Belletra.Basis.Controls.BelletraButton
-        btnPrev = New Belletra.Basis.Controls.BelletraButton
-        grdPositionen = New Belletra.Basis.Controls.BelletraDataGridView
-        bNavPositionen = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        btnNext = New Quatero.Controls.EvrovanButton
+        cmd_OpenRechnung = New Quatero.Controls.EvrovanButton
+        btnPrev = New Quatero.Controls.EvrovanButton
+        grdPositionen = New Quatero.Controls.EvrovanDataGridView
+        bNavPositionen = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         ToolStripLabel1 = New ToolStripLabel
         ToolStripSeparator1 = New ToolStripSeparator
         bsAboKopf = New BindingSource(Me.components)
@@ -116,11 +116,11 @@ Partial Class ArtikelDetailsAbos
         Me.splitRechnungen.Size = New System.Drawing.Size(776, 508)
         Me.splitRechnungen.SplitterDistance = 229
         Me.splitRechnungen.TabIndex = 31
-        Me.splitRechnungen.BelletraSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
-        Me.splitRechnungen.BelletraSCPanel2MinSize = 25
-        Me.splitRechnungen.BelletraSCSplitterRegistryKey = "ADR_Details_Abo_Splitter"
-        Me.splitRechnungen.BelletraSCSplitterSaveOption = Belletra.Controls.BelletraSplitContainerSaveOption.Yes_Common
-        Me.splitRechnungen.BelletraSplitterLineEnabled = True
+        Me.splitRechnungen.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
+        Me.splitRechnungen.EvrovanSCPanel2MinSize = 25
+        Me.splitRechnungen.EvrovanSCSplitterRegistryKey = "ADR_Details_Abo_Splitter"
+        Me.splitRechnungen.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.Yes_Common
+        Me.splitRechnungen.EvrovanSplitterLineEnabled = True
         '
         'btnEnabledStatus
         '
@@ -146,7 +146,7 @@ Partial Class ArtikelDetailsAbos
         Me.grdAbos.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdAbos.Size = New System.Drawing.Size(770, 197)
         Me.grdAbos.TabIndex = 0
-        Me.grdAbos.BelletraDGVColsNotInvisible = Nothing
+        Me.grdAbos.EvrovanDGVColsNotInvisible = Nothing
         EDITABOS_5.DisplayIndex = 0
         EDITABOS_5.Name = "Vorgang"
 
@@ -176,18 +176,18 @@ Partial Class ArtikelDetailsAbos
         EDITABOS_13.Name = "öffnen"
         EDITABOS_13.Width = 30
 
-        Me.grdAbos.BelletraDGVDefaultColumns.Add(EDITABOS_5)
-        Me.grdAbos.BelletraDGVDefaultColumns.Add(EDITABOS_6)
-        Me.grdAbos.BelletraDGVDefaultColumns.Add(EDITABOS_7)
-        Me.grdAbos.BelletraDGVDefaultColumns.Add(EDITABOS_8)
-        Me.grdAbos.BelletraDGVDefaultColumns.Add(EDITABOS_9)
-        Me.grdAbos.BelletraDGVDefaultColumns.Add(EDITABOS_10)
-        Me.grdAbos.BelletraDGVDefaultColumns.Add(EDITABOS_11)
-        Me.grdAbos.BelletraDGVDefaultColumns.Add(EDITABOS_12)
-        Me.grdAbos.BelletraDGVDefaultColumns.Add(EDITABOS_13)
-        Me.grdAbos.BelletraDGVEditColumns = Nothing
-        Me.grdAbos.BelletraDGVRegistryKey = "ADR_Details_Abo_KopfDaten1"
-        Me.grdAbos.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.Yes_Common
+        Me.grdAbos.EvrovanDGVDefaultColumns.Add(EDITABOS_5)
+        Me.grdAbos.EvrovanDGVDefaultColumns.Add(EDITABOS_6)
+        Me.grdAbos.EvrovanDGVDefaultColumns.Add(EDITABOS_7)
+        Me.grdAbos.EvrovanDGVDefaultColumns.Add(EDITABOS_8)
+        Me.grdAbos.EvrovanDGVDefaultColumns.Add(EDITABOS_9)
+        Me.grdAbos.EvrovanDGVDefaultColumns.Add(EDITABOS_10)
+        Me.grdAbos.EvrovanDGVDefaultColumns.Add(EDITABOS_11)
+        Me.grdAbos.EvrovanDGVDefaultColumns.Add(EDITABOS_12)
+        Me.grdAbos.EvrovanDGVDefaultColumns.Add(EDITABOS_13)
+        Me.grdAbos.EvrovanDGVEditColumns = Nothing
+        Me.grdAbos.EvrovanDGVRegistryKey = "ADR_Details_Abo_KopfDaten1"
+        Me.grdAbos.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Yes_Common
         '
         'bNavAbo
         '
@@ -245,9 +245,9 @@ Partial Class ArtikelDetailsAbos
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'cmd_OpenRechnung
         '
@@ -270,9 +270,9 @@ Partial Class ArtikelDetailsAbos
         Me.cmd_OpenRechnung.Belletra_BorderRadius = 0
         Me.cmd_OpenRechnung.Belletra_BorderSize = 1
         Me.cmd_OpenRechnung.Belletra_UseCustomFlatDesign = False
-        Me.cmd_OpenRechnung.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.cmd_OpenRechnung.BelletraClickOnEnter = False
-        Me.cmd_OpenRechnung.BelletraImageKey = "Bearbeiten"
+        Me.cmd_OpenRechnung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.cmd_OpenRechnung.EvrovanClickOnEnter = False
+        Me.cmd_OpenRechnung.EvrovanImageKey = "Bearbeiten"
         '
         'btnPrev
         '
@@ -295,9 +295,9 @@ Partial Class ArtikelDetailsAbos
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'grdPositionen
         '
@@ -312,7 +312,7 @@ Partial Class ArtikelDetailsAbos
         Me.grdPositionen.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdPositionen.Size = New System.Drawing.Size(772, 216)
         Me.grdPositionen.TabIndex = 32
-        Me.grdPositionen.BelletraDGVColsNotInvisible = Nothing
+        Me.grdPositionen.EvrovanDGVColsNotInvisible = Nothing
         EDITABOS_POSITIONEN_14.DisplayIndex = 0
         EDITABOS_POSITIONEN_14.Name = "Position"
         EDITABOS_POSITIONEN_14.Width = 35
@@ -345,17 +345,17 @@ Partial Class ArtikelDetailsAbos
         EDITABOS_POSITIONEN_21.Visible = False
         EDITABOS_POSITIONEN_21.Width = 40
 
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(EDITABOS_POSITIONEN_14)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(EDITABOS_POSITIONEN_15)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(EDITABOS_POSITIONEN_16)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(EDITABOS_POSITIONEN_17)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(EDITABOS_POSITIONEN_18)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(EDITABOS_POSITIONEN_19)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(EDITABOS_POSITIONEN_20)
-        Me.grdPositionen.BelletraDGVDefaultColumns.Add(EDITABOS_POSITIONEN_21)
-        Me.grdPositionen.BelletraDGVEditColumns = Nothing
-        Me.grdPositionen.BelletraDGVRegistryKey = "ADR_Details_Abo_PosDaten1"
-        Me.grdPositionen.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.Yes_Common
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(EDITABOS_POSITIONEN_14)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(EDITABOS_POSITIONEN_15)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(EDITABOS_POSITIONEN_16)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(EDITABOS_POSITIONEN_17)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(EDITABOS_POSITIONEN_18)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(EDITABOS_POSITIONEN_19)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(EDITABOS_POSITIONEN_20)
+        Me.grdPositionen.EvrovanDGVDefaultColumns.Add(EDITABOS_POSITIONEN_21)
+        Me.grdPositionen.EvrovanDGVEditColumns = Nothing
+        Me.grdPositionen.EvrovanDGVRegistryKey = "ADR_Details_Abo_PosDaten1"
+        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Yes_Common
         '
         'bNavPositionen
         '
@@ -434,8 +434,8 @@ Partial Class ArtikelDetailsAbos
         Me.Controls.Add(Me.GroupBox2)
         Me.Name = "ArtikelDetailsAbos"
         Me.Text = "ArtikelDetailsAbos"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.GroupBox2.ResumeLayout(False)
         Me.splitRechnungen.Panel1.ResumeLayout(False)
         Me.splitRechnungen.Panel2.ResumeLayout(False)
@@ -455,17 +455,17 @@ Partial Class ArtikelDetailsAbos
 
     End Sub
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents splitRechnungen As Belletra.Controls.BelletraSplitContainer
+    Friend WithEvents splitRechnungen As Quatero.Controls.EvrovanSplitContainer
     Friend WithEvents btnEnabledStatus As System.Windows.Forms.Button
-    Friend WithEvents grdAbos As Belletra.Basis.Controls.BelletraDataGridView
-    Friend WithEvents bNavAbo As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents grdAbos As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bNavAbo As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents btnNext As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents cmd_OpenRechnung As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnPrev As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents grdPositionen As Belletra.Basis.Controls.BelletraDataGridView
-    Friend WithEvents bNavPositionen As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
+    Friend WithEvents cmd_OpenRechnung As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
+    Friend WithEvents grdPositionen As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bNavPositionen As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents bsAboKopf As System.Windows.Forms.BindingSource

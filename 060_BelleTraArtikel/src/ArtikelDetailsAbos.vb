@@ -1,7 +1,7 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Controls
+Imports Quatero.Basis
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Controls
 Imports BelleTra.Artikel.Allgemein
 
 ''' <summary>
@@ -9,7 +9,7 @@ Imports BelleTra.Artikel.Allgemein
 ''' totals of Vk1.
 ''' </summary>
 Public Class ArtikelDetailsAbos
-    Inherits BelletraForm
+    Inherits EvrovanForm
     Implements IArtikelDetailForm
 
     Private m_Artikel As BelleTra.Artikel.Artikel
@@ -30,8 +30,8 @@ Public Class ArtikelDetailsAbos
     End Sub
     Public Sub New(ByVal nArtikel As BelleTra.Artikel.Artikel, ByVal nMainForm As BelleTra.Artikel.ArtikelMain)
         Me.InitializeComponent()
-        Me.BelletraFormTabWithEnterExcludeControls.Add(Me.btnPrev)
-        Me.BelletraFormTabWithEnterExcludeControls.Add(Me.btnNext)
+        Me.EvrovanFormTabWithEnterExcludeControls.Add(Me.btnPrev)
+        Me.EvrovanFormTabWithEnterExcludeControls.Add(Me.btnNext)
         m_Artikel = nArtikel
         m_MainForm = nMainForm
     End Sub
@@ -182,7 +182,7 @@ Public Class ArtikelDetailsAbos
         Try
             AboÖffnen()
         Catch ex As Exception
-            BelletraMsgBox.Show("Kein Vorgang ausgewählt, Abo-Modul kann nicht geöffnet werden", BelletraMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Kein Vorgang ausgewählt, Abo-Modul kann nicht geöffnet werden", EvrovanMsgBoxStyle.ButtonOKOnly)
         End Try
     End Sub
 
@@ -191,7 +191,7 @@ Public Class ArtikelDetailsAbos
         ' the row that was right-clicked.
         If e.Button = System.Windows.Forms.MouseButtons.Right And e.RowIndex >= 0 Then
             grdAbos.SelectRow(e.RowIndex)
-            Dim aboPopup As Belletra.Basis.Forms.PopUp = New Belletra.Basis.Forms.PopUp(Me)
+            Dim aboPopup As Quatero.Basis.Forms.PopUp = New Quatero.Basis.Forms.PopUp(Me)
 
             ' The hidden btnEnabledStatus only carries the enabled state for this menu item.
             aboPopup.AddItem("Öffnen", "Öffnen", AddressOf popUp_Oeffnen_Click, btnEnabledStatus.Enabled)
@@ -238,13 +238,13 @@ Public Class ArtikelDetailsAbos
                     If AboNummer <> 0 Then         'Datensatz vorhanden...
                         ' Runs before BuchAboBearbeiten so that the Access procedure is called
                         ' first.
-                        Basis.App.AccessApplication.Run("ActivateAccess")
-                        Basis.App.AccessApplication.Run("BuchAboBearbeiten", AboNummer)
+                        Quatero.Basis.App.AccessApplication.Run("ActivateAccess")
+                        Quatero.Basis.App.AccessApplication.Run("BuchAboBearbeiten", AboNummer)
                     Else
-                        BelletraMsgBox.Show("Kein Vorgang ausgewählt, Abos kann nicht geöffnet werden.", BelletraMsgBoxStyle.OkOnly)
+                        EvrovanMsgBox.Show("Kein Vorgang ausgewählt, Abos kann nicht geöffnet werden.", EvrovanMsgBoxStyle.ButtonOKOnly)
                     End If
                 Catch ex As Exception
-                    BelletraMsgBox.Show("Fehler beim Öffnen der Abos.", BelletraMsgBoxStyle.OkOnly)
+                    EvrovanMsgBox.Show("Fehler beim Öffnen der Abos.", EvrovanMsgBoxStyle.ButtonOKOnly)
                 End Try
             End If
         End If

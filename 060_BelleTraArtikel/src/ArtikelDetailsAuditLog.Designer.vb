@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelDetailsAuditLog
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -24,13 +24,13 @@ Partial Class ArtikelDetailsAuditLog
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ArtikelDetailsAuditLog))
-        Me.btnPrev = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnNext = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnPrev = New Quatero.Controls.EvrovanButton()
+        Me.btnNext = New Quatero.Controls.EvrovanButton()
         Me.gbAuditLog = New System.Windows.Forms.GroupBox()
-        Me.bNavAuditLog = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavAuditLog = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.grdAuditLog = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.grdAuditLog = New Quatero.Controls.EvrovanDataGridView()
         Me.btnEnabledStatus = New System.Windows.Forms.Button()
         Me.bsAuditLog = New System.Windows.Forms.BindingSource(Me.components)
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
@@ -62,9 +62,9 @@ Partial Class ArtikelDetailsAuditLog
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'btnNext
         '
@@ -87,9 +87,9 @@ Partial Class ArtikelDetailsAuditLog
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'gbAuditLog
         '
@@ -157,12 +157,12 @@ Partial Class ArtikelDetailsAuditLog
         Me.grdAuditLog.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdAuditLog.Size = New System.Drawing.Size(863, 330)
         Me.grdAuditLog.TabIndex = 52
-        Me.grdAuditLog.BelletraDGVColsNotInvisible = Nothing
-        Me.grdAuditLog.BelletraDGVEditColumns = Nothing
-        Me.grdAuditLog.BelletraDGVRegistryKey = "ArtikelDetailsAuditLog_grdAuditLog"
-        Me.grdAuditLog.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.Keine
-        Me.grdAuditLog.BelletraDGVShowColumnsMenue = False
-        Me.grdAuditLog.BelletraEnableSystemContextMenu = False
+        Me.grdAuditLog.EvrovanDGVColsNotInvisible = Nothing
+        Me.grdAuditLog.EvrovanDGVEditColumns = Nothing
+        Me.grdAuditLog.EvrovanDGVRegistryKey = "ArtikelDetailsAuditLog_grdAuditLog"
+        Me.grdAuditLog.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Keine
+        Me.grdAuditLog.EvrovanDGVShowColumnsMenue = False
+        Me.grdAuditLog.EvrovanEnableSystemContextMenu = False
         '
         'btnEnabledStatus
         '
@@ -190,8 +190,8 @@ Partial Class ArtikelDetailsAuditLog
         Me.Controls.Add(Me.btnPrev)
         Me.Name = "ArtikelDetailsAuditLog"
         Me.Text = "ArtikelDetailsBundle"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.gbAuditLog.ResumeLayout(False)
         CType(Me.bNavAuditLog, System.ComponentModel.ISupportInitialize).EndInit()
         Me.bNavAuditLog.ResumeLayout(False)
@@ -201,11 +201,11 @@ Partial Class ArtikelDetailsAuditLog
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents btnPrev As Basis.Controls.BelletraButton
-    Friend WithEvents btnNext As Basis.Controls.BelletraButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
     Friend WithEvents gbAuditLog As System.Windows.Forms.GroupBox
-    Friend WithEvents grdAuditLog As Basis.Controls.BelletraDataGridView
-    Friend WithEvents bNavAuditLog As Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents grdAuditLog As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bNavAuditLog As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents bsAuditLog As BindingSource

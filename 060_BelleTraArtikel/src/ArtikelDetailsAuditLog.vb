@@ -1,12 +1,12 @@
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.Datenbank
 Imports BelleTra.Artikel.Allgemein
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 ''' <summary>
 ''' Shows the audit log of one article and lets the user step through the article tree.
 ''' </summary>
 Public Class ArtikelDetailsAuditLog
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
     Implements IArtikelDetailForm
 
     Private m_Artikel As Artikel
@@ -20,14 +20,14 @@ Public Class ArtikelDetailsAuditLog
     Public Sub New(nArtikel As Artikel, nMainForm As ArtikelMain)
         InitializeComponent()
 
-        BelletraFormAutoBackColorEnabled = False
-        BelletraFormControlsEnabledSetzen = True
+        EvrovanFormAutoBackColorEnabled = False
+        EvrovanFormControlsEnabledSetzen = True
         ' The navigation buttons are exempt from the form's enabled handling switched on above.
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
-        BelletraFormMouseDownEnabled = True
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
+        EvrovanFormMouseDownEnabled = True
         Me.BackColor = Color.Transparent
-        BelletraFormTabWithEnterExcludeControls.Add(btnNext)
+        EvrovanFormTabWithEnterExcludeControls.Add(btnNext)
 
         m_Artikel = nArtikel
         m_MainForm = nMainForm

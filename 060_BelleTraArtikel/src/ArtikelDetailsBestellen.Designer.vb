@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelDetailsBestellen
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -532,8 +532,8 @@ Partial Class ArtikelDetailsBestellen
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "ArtikelDetailsBestellen"
         Me.Text = "ArtikelDetailsBestellen"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = -20
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = -20
         Me.gbBestellen.ResumeLayout(False)
         Me.gbBestellen.PerformLayout()
         Me.ResumeLayout(False)

@@ -1,11 +1,11 @@
 Imports Belletra.Artikel.Allgemein
 Imports BelleTra.Artikel.Daten
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.Datenbank
 Imports Belletra.Basis.FormGenerator
 Imports BelleTra.Adressen
 
 Public Class ArtikelDetailsBestellen
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
     Implements IArtikelDetailForm
     Private m_Artikel As Artikel
     Private m_MainForm As ArtikelMain
@@ -15,9 +15,9 @@ Public Class ArtikelDetailsBestellen
         InitializeComponent()
 
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
-        Me.BelletraFormAutoBackColorEnabled = False
-        Me.BelletraFormControlsEnabledSetzen = True 'Dadurch verwendet BelletraForm die Farben der VierObject
-        Me.BelletraFormMouseDownEnabled = True 'Auch das muss eingeschaltet sein, wenn BelletraFormControlsEnabledSetzen= True
+        Me.EvrovanFormAutoBackColorEnabled = False
+        Me.EvrovanFormControlsEnabledSetzen = True 'Dadurch verwendet BelletraForm die Farben der VierObject
+        Me.EvrovanFormMouseDownEnabled = True 'Auch das muss eingeschaltet sein, wenn BelletraFormControlsEnabledSetzen= True
         Me.BackColor = Color.Transparent
 
         m_Artikel = nArtikel

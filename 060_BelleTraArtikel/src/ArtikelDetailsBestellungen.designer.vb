@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelDetailsBestellungen
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -27,7 +27,7 @@ Partial Class ArtikelDetailsBestellungen
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ArtikelDetailsBestellungen))
         Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.grdBestellungen_Details = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.grdBestellungen_Details = New Quatero.Controls.EvrovanDataGridView()
         Me.clmLieferant_Details = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clmVorgangNr_Details = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clmLfdNr_Details = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -45,10 +45,10 @@ Partial Class ArtikelDetailsBestellungen
         Me.clmVorm_Details = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.clmMeldeNr_Details = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.PosVK = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.bNavBestellungen = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavBestellungen = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.cmdBestellungOeffnen = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
+        Me.cmdBestellungOeffnen = New Quatero.Controls.EvrovanSmallToolStripButton()
         Me.tslbl_Partie = New System.Windows.Forms.ToolStripLabel()
         Me.ToolStripLabel2 = New System.Windows.Forms.ToolStripLabel()
         Me.tslbl_Menge = New System.Windows.Forms.ToolStripLabel()
@@ -56,7 +56,7 @@ Partial Class ArtikelDetailsBestellungen
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.lbl_Markierte_Summe = New System.Windows.Forms.ToolStripLabel()
         Me.Lbl_Markiert = New System.Windows.Forms.ToolStripLabel()
-        Me.grdBestellungen = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.grdBestellungen = New Quatero.Controls.EvrovanDataGridView()
         Me.Lieferant = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.VorgangNr = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.LfdNr = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -64,7 +64,7 @@ Partial Class ArtikelDetailsBestellungen
         Me.clmBestellMenge = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Menge = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Partie = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.Bestelldatum = New Belletra.Basis.Controls.BelletraDataGridDatumAnzeige()
+        Me.Bestelldatum = New Quatero.Controls.EvrovanDataGridDatumAnzeige()
         Me.Lieferdatum = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.RechnungDatum = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.LieferscheinNr = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -78,10 +78,10 @@ Partial Class ArtikelDetailsBestellungen
         Me.VK = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.grpOptionen = New System.Windows.Forms.GroupBox()
         Me.chkMitBewegung = New System.Windows.Forms.CheckBox()
-        Me.bNavBestellungen_Details = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavBestellungen_Details = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.ToolStripLabel3 = New System.Windows.Forms.ToolStripLabel()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
-        Me.cmdBestellungOeffnen_Details = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
+        Me.cmdBestellungOeffnen_Details = New Quatero.Controls.EvrovanSmallToolStripButton()
         Me.tslbl_Partie_Details = New System.Windows.Forms.ToolStripLabel()
         Me.ToolStripLabel5 = New System.Windows.Forms.ToolStripLabel()
         Me.tslbl_Menge_Details = New System.Windows.Forms.ToolStripLabel()
@@ -100,7 +100,7 @@ Partial Class ArtikelDetailsBestellungen
         Me.check_Best_SO = New System.Windows.Forms.CheckBox()
         Me.check_Best_XX = New System.Windows.Forms.CheckBox()
         Me.grpEditData = New System.Windows.Forms.GroupBox()
-        Me.cmd_SaveBestelldaten = New Belletra.Basis.Controls.BelletraButton()
+        Me.cmd_SaveBestelldaten = New Quatero.Controls.EvrovanButton()
         Me.check_Vorgemerkt = New System.Windows.Forms.CheckBox()
         Me.txt_MeldeNr = New System.Windows.Forms.TextBox()
         Me.Label5 = New System.Windows.Forms.Label()
@@ -111,8 +111,8 @@ Partial Class ArtikelDetailsBestellungen
         Me.txt_Menge = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.btnEnabledStatus = New System.Windows.Forms.Button()
-        Me.btnPrev = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnNext = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnPrev = New Quatero.Controls.EvrovanButton()
+        Me.btnNext = New Quatero.Controls.EvrovanButton()
         Me.bsBestellungen = New System.Windows.Forms.BindingSource(Me.components)
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.bsBestellungen_Details = New System.Windows.Forms.BindingSource(Me.components)
@@ -169,11 +169,11 @@ Partial Class ArtikelDetailsBestellungen
         Me.grdBestellungen_Details.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdBestellungen_Details.Size = New System.Drawing.Size(1039, 155)
         Me.grdBestellungen_Details.TabIndex = 1
-        Me.grdBestellungen_Details.BelletraDGVColsNotInvisible = Nothing
-        Me.grdBestellungen_Details.BelletraDGVEditColumns = Nothing
-        Me.grdBestellungen_Details.BelletraDGVRegistryKey = "ArtikelDetailsBestellungen_grdBestellungen_Details"
-        Me.grdBestellungen_Details.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.None
-        Me.grdBestellungen_Details.BelletraEnableSystemContextMenu = False
+        Me.grdBestellungen_Details.EvrovanDGVColsNotInvisible = Nothing
+        Me.grdBestellungen_Details.EvrovanDGVEditColumns = Nothing
+        Me.grdBestellungen_Details.EvrovanDGVRegistryKey = "ArtikelDetailsBestellungen_grdBestellungen_Details"
+        Me.grdBestellungen_Details.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
+        Me.grdBestellungen_Details.EvrovanEnableSystemContextMenu = False
         '
         'clmLieferant_Details
         '
@@ -360,7 +360,7 @@ Partial Class ArtikelDetailsBestellungen
         Me.cmdBestellungOeffnen.Name = "cmdBestellungOeffnen"
         Me.cmdBestellungOeffnen.Size = New System.Drawing.Size(23, 22)
         Me.cmdBestellungOeffnen.Text = "BelletraSmallToolStripButton1"
-        Me.cmdBestellungOeffnen.BelletraImageKey = "Bearbeiten"
+        Me.cmdBestellungOeffnen.EvrovanImageKey = "Bearbeiten"
         '
         'tslbl_Partie
         '
@@ -426,11 +426,11 @@ Partial Class ArtikelDetailsBestellungen
         Me.grdBestellungen.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdBestellungen.Size = New System.Drawing.Size(1039, 288)
         Me.grdBestellungen.TabIndex = 0
-        Me.grdBestellungen.BelletraDGVColsNotInvisible = Nothing
-        Me.grdBestellungen.BelletraDGVEditColumns = Nothing
-        Me.grdBestellungen.BelletraDGVRegistryKey = "ArtikelDetailsBestellungen_grdBestellungen"
-        Me.grdBestellungen.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.KeepColWidth_Arrang
-        Me.grdBestellungen.BelletraEnableSystemContextMenu = False
+        Me.grdBestellungen.EvrovanDGVColsNotInvisible = Nothing
+        Me.grdBestellungen.EvrovanDGVEditColumns = Nothing
+        Me.grdBestellungen.EvrovanDGVRegistryKey = "ArtikelDetailsBestellungen_grdBestellungen"
+        Me.grdBestellungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.KeepColWidth_Arrang
+        Me.grdBestellungen.EvrovanEnableSystemContextMenu = False
         '
         'Lieferant
         '
@@ -656,7 +656,7 @@ Partial Class ArtikelDetailsBestellungen
         Me.cmdBestellungOeffnen_Details.Name = "cmdBestellungOeffnen_Details"
         Me.cmdBestellungOeffnen_Details.Size = New System.Drawing.Size(23, 22)
         Me.cmdBestellungOeffnen_Details.Text = "BelletraSmallToolStripButton1"
-        Me.cmdBestellungOeffnen_Details.BelletraImageKey = "Bearbeiten"
+        Me.cmdBestellungOeffnen_Details.EvrovanImageKey = "Bearbeiten"
         '
         'tslbl_Partie_Details
         '
@@ -856,9 +856,9 @@ Partial Class ArtikelDetailsBestellungen
         Me.cmd_SaveBestelldaten.Belletra_BorderRadius = 3
         Me.cmd_SaveBestelldaten.Belletra_BorderSize = 1
         Me.cmd_SaveBestelldaten.Belletra_UseCustomFlatDesign = False
-        Me.cmd_SaveBestelldaten.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.cmd_SaveBestelldaten.BelletraClickOnEnter = False
-        Me.cmd_SaveBestelldaten.BelletraImageKey = "Speichern"
+        Me.cmd_SaveBestelldaten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.cmd_SaveBestelldaten.EvrovanClickOnEnter = False
+        Me.cmd_SaveBestelldaten.EvrovanImageKey = "Speichern"
         '
         'check_Vorgemerkt
         '
@@ -970,9 +970,9 @@ Partial Class ArtikelDetailsBestellungen
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Small
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'btnNext
         '
@@ -995,9 +995,9 @@ Partial Class ArtikelDetailsBestellungen
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Small
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'bsBestellungen
         '
@@ -1018,8 +1018,8 @@ Partial Class ArtikelDetailsBestellungen
         Me.Controls.Add(Me.btnPrev)
         Me.Name = "ArtikelDetailsBestellungen"
         Me.Text = "ArtikelDetailsBestellungen"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.GroupBox1.ResumeLayout(False)
         CType(Me.grdBestellungen_Details, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.bNavBestellungen, System.ComponentModel.ISupportInitialize).EndInit()
@@ -1041,13 +1041,13 @@ Partial Class ArtikelDetailsBestellungen
 
     End Sub
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents btnPrev As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnNext As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
     Friend WithEvents btnEnabledStatus As System.Windows.Forms.Button
-    Friend WithEvents bNavBestellungen As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents bNavBestellungen As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents grdBestellungen As Belletra.Basis.Controls.BelletraDataGridView
+    Friend WithEvents grdBestellungen As Quatero.Controls.EvrovanDataGridView
     Friend WithEvents bsBestellungen As System.Windows.Forms.BindingSource
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents check_Best_SA As System.Windows.Forms.CheckBox
@@ -1070,22 +1070,22 @@ Partial Class ArtikelDetailsBestellungen
     Friend WithEvents txt_Menge As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
-    Friend WithEvents cmd_SaveBestelldaten As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents cmdBestellungOeffnen As Belletra.Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents cmd_SaveBestelldaten As Quatero.Controls.EvrovanButton
+    Friend WithEvents cmdBestellungOeffnen As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents tslbl_Partie As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents tslbl_Menge As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents bNavBestellungen_Details As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents bNavBestellungen_Details As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents ToolStripLabel3 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents cmdBestellungOeffnen_Details As Belletra.Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents cmdBestellungOeffnen_Details As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents tslbl_Partie_Details As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripLabel5 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents tslbl_Menge_Details As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripLabel7 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents bsBestellungen_Details As System.Windows.Forms.BindingSource
-    Friend WithEvents grdBestellungen_Details As Belletra.Basis.Controls.BelletraDataGridView
+    Friend WithEvents grdBestellungen_Details As Quatero.Controls.EvrovanDataGridView
     Friend WithEvents grpOptionen As System.Windows.Forms.GroupBox
     Friend WithEvents chkMitBewegung As System.Windows.Forms.CheckBox
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
@@ -1098,7 +1098,7 @@ Partial Class ArtikelDetailsBestellungen
     Friend WithEvents clmBestellMenge As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Menge As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Partie As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Bestelldatum As Belletra.Basis.Controls.BelletraDataGridDatumAnzeige
+    Friend WithEvents Bestelldatum As Quatero.Controls.EvrovanDataGridDatumAnzeige
     Friend WithEvents Lieferdatum As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents RechnungDatum As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents LieferscheinNr As System.Windows.Forms.DataGridViewTextBoxColumn

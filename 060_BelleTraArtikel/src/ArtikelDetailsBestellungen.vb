@@ -1,9 +1,9 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Vorgaben
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Vorgaben
 Imports Belletra.Basis.Variables
-Imports Belletra.Basis.WPF
+Imports Quatero.Basis.WPF
 Imports BelleTra.Artikel.Allgemein
 
 Public Class ArtikelDetailsBestellungen
@@ -50,37 +50,37 @@ Public Class ArtikelDetailsBestellungen
         InitializeComponent()
 
         ' Automatische Farbanpassung des Formulars deaktiviert
-        BelletraFormAutoBackColorEnabled = False
+        EvrovanFormAutoBackColorEnabled = False
 
         ' Formularcontrols automatisch enablen, wenn Formular enabled wird
-        BelletraFormControlsEnabledSetzen = True
+        EvrovanFormControlsEnabledSetzen = True
 
         ' Formularcontrols nicht enablen, falls explizit ungewünscht
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.grdBestellungen)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.grdBestellungen)
 
         ' Mäusklicks auf Formular abfangen
-        BelletraFormMouseDownEnabled = True
-        BelletraFormMouseDownOption.MouseDownEvent = AddressOf Form_MouseDown
+        EvrovanFormMouseDownEnabled = True
+        EvrovanFormMouseDownOption.MouseDownEvent = AddressOf Form_MouseDown
 
         ' Transparenter Hintergrund für das Formular
         Me.BackColor = Color.Transparent
 
         ' Formularcontrols, welche nicht automatisch (enabled = false) geändert werden dürfen
         ' (Zusätzlich zu denen aus den Symbolleisten und Men)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnNext)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnPrev)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnNext)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnPrev)
 
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_AO)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_BE)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_LL)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_LR)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_LT)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_R)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_SA)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_SA)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_SO)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_XX)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.chkMitBewegung)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_AO)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_BE)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_LL)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_LR)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_LT)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_R)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_SA)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_SA)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_SO)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_XX)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.chkMitBewegung)
 
         m_Artikel = nArtikel
         m_MainForm = nMainForm
@@ -641,7 +641,7 @@ Public Class ArtikelDetailsBestellungen
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             grdBestellungen.SelectRow(e.RowIndex)
 
-            Dim Menue As New Basis.Forms.PopUp(CType(grdBestellungen, Control))
+            Dim Menue As New Quatero.Basis.Forms.PopUp(CType(grdBestellungen, Control))
             ' The menu action opens m_AktBestVorgangNr, which the SelectionChanged handler takes
             ' from the current row.
             Menue.AddItem("Bestellvorgang öffnen", "Werkzeug", AddressOf OpenBestellvorgangAktVorgang)
@@ -666,7 +666,7 @@ Public Class ArtikelDetailsBestellungen
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             grdBestellungen_Details.SelectRow(e.RowIndex)
 
-            Dim Menue As New Basis.Forms.PopUp(CType(grdBestellungen_Details, Control))
+            Dim Menue As New Quatero.Basis.Forms.PopUp(CType(grdBestellungen_Details, Control))
             Menue.AddItem("Bestellvorgang öffnen", "Werkzeug", AddressOf OpenBestellvorgangAktVorgang_Details)
             Menue.Show()
         End If
@@ -736,7 +736,7 @@ Public Class ArtikelDetailsBestellungen
                             App.AccessApplication.Run("ActivateAccess")
                             App.AccessApplication.Run("COM_BestellbuchFilterVorgangNr", lngVorgang)
                         Else
-                            Dim accAufruf As New BelletraWpfAccessAufruf()
+                            Dim accAufruf As New EvrovanWpfAccessAufruf()
                             accAufruf.RunFunctionWithArgs("COM_BestellbuchFilterVorgangNr", lngVorgang)
                         End If
                     Catch ex As Exception

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelDetailsBestellungen_Alles
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -26,15 +26,15 @@ Partial Class ArtikelDetailsBestellungen_Alles
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ArtikelDetailsBestellungen_Alles))
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.bNavBestellungen = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavBestellungen = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.cmdBestellungOeffnen = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
+        Me.cmdBestellungOeffnen = New Quatero.Controls.EvrovanSmallToolStripButton()
         Me.tslbl_Partie = New System.Windows.Forms.ToolStripLabel()
         Me.ToolStripLabel2 = New System.Windows.Forms.ToolStripLabel()
         Me.tslbl_Menge = New System.Windows.Forms.ToolStripLabel()
         Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel()
-        Me.grdBestellungen = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.grdBestellungen = New Quatero.Controls.EvrovanDataGridView()
         Me.grpOptionen = New System.Windows.Forms.GroupBox()
         Me.chkMitBewegung = New System.Windows.Forms.CheckBox()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
@@ -48,7 +48,7 @@ Partial Class ArtikelDetailsBestellungen_Alles
         Me.check_Best_SO = New System.Windows.Forms.CheckBox()
         Me.check_Best_XX = New System.Windows.Forms.CheckBox()
         Me.grpEditData = New System.Windows.Forms.GroupBox()
-        Me.cmd_SaveBestelldaten = New Belletra.Basis.Controls.BelletraButton()
+        Me.cmd_SaveBestelldaten = New Quatero.Controls.EvrovanButton()
         Me.check_Vorgemerkt = New System.Windows.Forms.CheckBox()
         Me.txt_MeldeNr = New System.Windows.Forms.TextBox()
         Me.Label5 = New System.Windows.Forms.Label()
@@ -59,8 +59,8 @@ Partial Class ArtikelDetailsBestellungen_Alles
         Me.txt_Menge = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.btnEnabledStatus = New System.Windows.Forms.Button()
-        Me.btnPrev = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnNext = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnPrev = New Quatero.Controls.EvrovanButton()
+        Me.btnNext = New Quatero.Controls.EvrovanButton()
         Me.bsBestellungen = New System.Windows.Forms.BindingSource(Me.components)
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.bsBestellungen_Details = New System.Windows.Forms.BindingSource(Me.components)
@@ -70,7 +70,7 @@ Partial Class ArtikelDetailsBestellungen_Alles
         Me.Status = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Menge = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Partie = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.Bestelldatum = New Belletra.Basis.Controls.BelletraDataGridDatumAnzeige()
+        Me.Bestelldatum = New Quatero.Controls.EvrovanDataGridDatumAnzeige()
         Me.Lieferdatum = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.RechnungDatum = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.LieferscheinNr = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -157,7 +157,7 @@ Partial Class ArtikelDetailsBestellungen_Alles
         Me.cmdBestellungOeffnen.Name = "cmdBestellungOeffnen"
         Me.cmdBestellungOeffnen.Size = New System.Drawing.Size(23, 22)
         Me.cmdBestellungOeffnen.Text = "BelletraSmallToolStripButton1"
-        Me.cmdBestellungOeffnen.BelletraImageKey = "Bearbeiten"
+        Me.cmdBestellungOeffnen.EvrovanImageKey = "Bearbeiten"
         '
         'tslbl_Partie
         '
@@ -207,11 +207,11 @@ Partial Class ArtikelDetailsBestellungen_Alles
         Me.grdBestellungen.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdBestellungen.Size = New System.Drawing.Size(1039, 473)
         Me.grdBestellungen.TabIndex = 0
-        Me.grdBestellungen.BelletraDGVColsNotInvisible = Nothing
-        Me.grdBestellungen.BelletraDGVEditColumns = Nothing
-        Me.grdBestellungen.BelletraDGVRegistryKey = "ArtikelDetailsBestellungen_grdBestellungen_Alles"
-        Me.grdBestellungen.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.NichtSpeichern
-        Me.grdBestellungen.BelletraEnableSystemContextMenu = False
+        Me.grdBestellungen.EvrovanDGVColsNotInvisible = Nothing
+        Me.grdBestellungen.EvrovanDGVEditColumns = Nothing
+        Me.grdBestellungen.EvrovanDGVRegistryKey = "ArtikelDetailsBestellungen_grdBestellungen_Alles"
+        Me.grdBestellungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
+        Me.grdBestellungen.EvrovanEnableSystemContextMenu = False
         '
         'grpOptionen
         '
@@ -385,9 +385,9 @@ Partial Class ArtikelDetailsBestellungen_Alles
         Me.cmd_SaveBestelldaten.Belletra_BorderRadius = 0
         Me.cmd_SaveBestelldaten.Belletra_BorderSize = 1
         Me.cmd_SaveBestelldaten.Belletra_UseCustomFlatDesign = False
-        Me.cmd_SaveBestelldaten.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Kleine
-        Me.cmd_SaveBestelldaten.BelletraClickOnEnter = False
-        Me.cmd_SaveBestelldaten.BelletraImageKey = "Speichern"
+        Me.cmd_SaveBestelldaten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.cmd_SaveBestelldaten.EvrovanClickOnEnter = False
+        Me.cmd_SaveBestelldaten.EvrovanImageKey = "Speichern"
         '
         'check_Vorgemerkt
         '
@@ -499,9 +499,9 @@ Partial Class ArtikelDetailsBestellungen_Alles
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Kleine
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'btnNext
         '
@@ -524,9 +524,9 @@ Partial Class ArtikelDetailsBestellungen_Alles
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Kleine
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'bsBestellungen
         '
@@ -706,8 +706,8 @@ Partial Class ArtikelDetailsBestellungen_Alles
         Me.Controls.Add(Me.btnPrev)
         Me.Name = "ArtikelDetailsBestellungen_Alles"
         Me.Text = "ArtikelDetailsBestellungen"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.GroupBox1.ResumeLayout(False)
         CType(Me.bNavBestellungen, System.ComponentModel.ISupportInitialize).EndInit()
         Me.bNavBestellungen.ResumeLayout(False)
@@ -725,13 +725,13 @@ Partial Class ArtikelDetailsBestellungen_Alles
 
     End Sub
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents btnPrev As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnNext As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
     Friend WithEvents btnEnabledStatus As System.Windows.Forms.Button
-    Friend WithEvents bNavBestellungen As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents bNavBestellungen As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents grdBestellungen As Belletra.Basis.Controls.BelletraDataGridView
+    Friend WithEvents grdBestellungen As Quatero.Controls.EvrovanDataGridView
     Friend WithEvents bsBestellungen As System.Windows.Forms.BindingSource
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents check_Best_SA As System.Windows.Forms.CheckBox
@@ -754,8 +754,8 @@ Partial Class ArtikelDetailsBestellungen_Alles
     Friend WithEvents txt_Menge As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
-    Friend WithEvents cmd_SaveBestelldaten As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents cmdBestellungOeffnen As Belletra.Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents cmd_SaveBestelldaten As Quatero.Controls.EvrovanButton
+    Friend WithEvents cmdBestellungOeffnen As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents tslbl_Partie As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents tslbl_Menge As System.Windows.Forms.ToolStripLabel
@@ -769,7 +769,7 @@ Partial Class ArtikelDetailsBestellungen_Alles
     Friend WithEvents Status As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Menge As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Partie As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Bestelldatum As Belletra.Basis.Controls.BelletraDataGridDatumAnzeige
+    Friend WithEvents Bestelldatum As Quatero.Controls.EvrovanDataGridDatumAnzeige
     Friend WithEvents Lieferdatum As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents RechnungDatum As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents LieferscheinNr As System.Windows.Forms.DataGridViewTextBoxColumn

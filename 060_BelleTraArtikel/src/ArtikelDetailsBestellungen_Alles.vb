@@ -1,17 +1,17 @@
 Imports System.Windows.Forms
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.Datenbank
 Imports Microsoft.Office.Interop
 Imports BelleTra.Artikel.Allgemein
 
 Public Class ArtikelDetailsBestellungen_Alles
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
     Implements IArtikelDetailForm
 
     Private m_Artikel As Artikel
     Private m_MainForm As ArtikelMain
-    Private m_SqlRe As Belletra.Basis.Datenbank.SqlConnectResult
+    Private m_SqlRe As Quatero.Basis.Datenbank.SqlConnectResult
 
-    Private m_SqlRe_Details As Belletra.Basis.Datenbank.SqlConnectResult
+    Private m_SqlRe_Details As Quatero.Basis.Datenbank.SqlConnectResult
 
     Private m_ArtikelInBEVorgaengen_AO As Boolean
     Private m_ArtikelInBEVorgaengen_BE As Boolean
@@ -38,28 +38,28 @@ Public Class ArtikelDetailsBestellungen_Alles
         InitializeComponent()
 
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
-        Me.BelletraFormAutoBackColorEnabled = False
-        Me.BelletraFormControlsEnabledSetzen = True
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.grdBestellungen)
+        Me.EvrovanFormAutoBackColorEnabled = False
+        Me.EvrovanFormControlsEnabledSetzen = True
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.grdBestellungen)
 
-        Me.BelletraFormMouseDownEnabled = True
-        Me.BelletraFormMouseDownOption.MouseDownEvent = AddressOf Me.Form_MouseDown
+        Me.EvrovanFormMouseDownEnabled = True
+        Me.EvrovanFormMouseDownOption.MouseDownEvent = AddressOf Me.Form_MouseDown
         Me.BackColor = Color.Transparent
 
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
 
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_AO)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_BE)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_LL)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_LR)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_LT)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_R)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_SA)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_SA)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_SO)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_XX)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.chkMitBewegung)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_AO)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_BE)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_LL)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_LR)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_LT)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_R)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_SA)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_SA)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_SO)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.check_Best_XX)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.chkMitBewegung)
 
 
         m_Artikel = nArtikel
@@ -266,13 +266,13 @@ Public Class ArtikelDetailsBestellungen_Alles
 
             ' SUM over no matching rows returns NULL, whose ToString is "", so the label shows 0
             ' instead of being blank.
-            If Belletra.Basis.Datentypen.UtilString.NZ(Dt.Rows(0).Item("MengeGesamt").ToString, "") = "" Then
+            If Quatero.Basis.Datentypen.UtilString.NZ(Dt.Rows(0).Item("MengeGesamt").ToString, "") = "" Then
                 tslbl_Menge.Text = CStr(0)
             Else
                 tslbl_Menge.Text = Dt.Rows(0).Item("MengeGesamt").ToString
             End If
 
-            If Belletra.Basis.Datentypen.UtilString.NZ(Dt.Rows(0).Item("PartieGesamt").ToString, "") = "" Then
+            If Quatero.Basis.Datentypen.UtilString.NZ(Dt.Rows(0).Item("PartieGesamt").ToString, "") = "" Then
                 tslbl_Partie.Text = CStr(0)
             Else
                 tslbl_Partie.Text = Dt.Rows(0).Item("PartieGesamt").ToString
@@ -325,11 +325,11 @@ Public Class ArtikelDetailsBestellungen_Alles
         End Set
     End Property
 
-    Public Property SqlRe() As Belletra.Basis.Datenbank.SqlConnectResult
+    Public Property SqlRe() As Quatero.Basis.Datenbank.SqlConnectResult
         Get
             Return m_SqlRe
         End Get
-        Set(value As Belletra.Basis.Datenbank.SqlConnectResult)
+        Set(value As Quatero.Basis.Datenbank.SqlConnectResult)
             m_SqlRe = value
         End Set
     End Property
@@ -354,7 +354,7 @@ Public Class ArtikelDetailsBestellungen_Alles
             Return m_ArtikelInBEVorgaengen_AO
         End Get
         Set(value As Boolean)           '' Benutzervorgaven
-            Belletra.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("ArtikelInBEVorgaengen_Alles_AO", value)
+            Quatero.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("ArtikelInBEVorgaengen_Alles_AO", value)
         End Set
     End Property
 
@@ -363,7 +363,7 @@ Public Class ArtikelDetailsBestellungen_Alles
             Return m_ArtikelInBEVorgaengen_BE
         End Get
         Set(value As Boolean)    '' Benutzervorgaven
-            Belletra.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("ArtikelInBEVorgaengen_Alles_BE", value)
+            Quatero.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("ArtikelInBEVorgaengen_Alles_BE", value)
         End Set
     End Property
 
@@ -372,7 +372,7 @@ Public Class ArtikelDetailsBestellungen_Alles
             Return m_ArtikelInBEVorgaengen_LL
         End Get
         Set(value As Boolean)    '' Benutzervorgaven
-            Belletra.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("ArtikelInBEVorgaengen_Alles_LL", value)
+            Quatero.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("ArtikelInBEVorgaengen_Alles_LL", value)
         End Set
     End Property
 
@@ -381,7 +381,7 @@ Public Class ArtikelDetailsBestellungen_Alles
             Return m_ArtikelInBEVorgaengen_LT
         End Get
         Set(value As Boolean)    '' Benutzervorgaven
-            Belletra.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("ArtikelInBEVorgaengen_Alles_LT", value)
+            Quatero.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("ArtikelInBEVorgaengen_Alles_LT", value)
         End Set
     End Property
 
@@ -390,7 +390,7 @@ Public Class ArtikelDetailsBestellungen_Alles
             Return m_ArtikelInBEVorgaengen_LR
         End Get
         Set(value As Boolean)    '' Benutzervorgaven
-            Belletra.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("ArtikelInBEVorgaengen_Alles_LR", value)
+            Quatero.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("ArtikelInBEVorgaengen_Alles_LR", value)
         End Set
     End Property
 
@@ -399,7 +399,7 @@ Public Class ArtikelDetailsBestellungen_Alles
             Return m_ArtikelInBEVorgaengen_SO
         End Get
         Set(value As Boolean)
-            Belletra.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("ArtikelInBEVorgaengen_Alles_SO", value)
+            Quatero.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("ArtikelInBEVorgaengen_Alles_SO", value)
         End Set
     End Property
 
@@ -408,7 +408,7 @@ Public Class ArtikelDetailsBestellungen_Alles
             Return m_ArtikelInBEVorgaengen_SA
         End Get
         Set(value As Boolean)
-            Belletra.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("ArtikelInBEVorgaengen_Alles_SA", value)
+            Quatero.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("ArtikelInBEVorgaengen_Alles_SA", value)
 
         End Set
     End Property
@@ -418,7 +418,7 @@ Public Class ArtikelDetailsBestellungen_Alles
             Return m_ArtikelInBEVorgaengen_XX
         End Get
         Set(value As Boolean)
-            Belletra.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("ArtikelInBEVorgaengen_Alles_XX", value)
+            Quatero.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("ArtikelInBEVorgaengen_Alles_XX", value)
 
         End Set
     End Property
@@ -428,25 +428,25 @@ Public Class ArtikelDetailsBestellungen_Alles
             Return m_ArtikelInBEVorgaengen_R
         End Get
         Set(value As Boolean)
-            Belletra.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("ArtikelInBEVorgaengen_Alles_R", value)
+            Quatero.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("ArtikelInBEVorgaengen_Alles_R", value)
         End Set
     End Property
 
     Private Sub initBestStatus()    '' Benutzervorgaven
-        m_ArtikelInBEVorgaengen_AO = Belletra.Basis.Vorgaben.VorgabeBool.GetVorgabewert("ArtikelInBEVorgaengen_Alles_AO", False)
-        m_ArtikelInBEVorgaengen_BE = Belletra.Basis.Vorgaben.VorgabeBool.GetVorgabewert("ArtikelInBEVorgaengen_Alles_BE", False)
-        m_ArtikelInBEVorgaengen_LL = Belletra.Basis.Vorgaben.VorgabeBool.GetVorgabewert("ArtikelInBEVorgaengen_Alles_LL", False)
-        m_ArtikelInBEVorgaengen_LT = Belletra.Basis.Vorgaben.VorgabeBool.GetVorgabewert("ArtikelInBEVorgaengen_Alles_LT", False)
-        m_ArtikelInBEVorgaengen_LR = Belletra.Basis.Vorgaben.VorgabeBool.GetVorgabewert("ArtikelInBEVorgaengen_Alles_LR", False)
-        m_ArtikelInBEVorgaengen_SO = Belletra.Basis.Vorgaben.VorgabeBool.GetVorgabewert("ArtikelInBEVorgaengen_Alles_SO", False)
-        m_ArtikelInBEVorgaengen_SA = Belletra.Basis.Vorgaben.VorgabeBool.GetVorgabewert("ArtikelInBEVorgaengen_Alles_SA", False)
-        m_ArtikelInBEVorgaengen_XX = Belletra.Basis.Vorgaben.VorgabeBool.GetVorgabewert("ArtikelInBEVorgaengen_Alles_XX", False)
-        m_ArtikelInBEVorgaengen_R = Belletra.Basis.Vorgaben.VorgabeBool.GetVorgabewert("ArtikelInBEVorgaengen_Alles_R", False)
+        m_ArtikelInBEVorgaengen_AO = Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("ArtikelInBEVorgaengen_Alles_AO", False)
+        m_ArtikelInBEVorgaengen_BE = Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("ArtikelInBEVorgaengen_Alles_BE", False)
+        m_ArtikelInBEVorgaengen_LL = Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("ArtikelInBEVorgaengen_Alles_LL", False)
+        m_ArtikelInBEVorgaengen_LT = Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("ArtikelInBEVorgaengen_Alles_LT", False)
+        m_ArtikelInBEVorgaengen_LR = Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("ArtikelInBEVorgaengen_Alles_LR", False)
+        m_ArtikelInBEVorgaengen_SO = Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("ArtikelInBEVorgaengen_Alles_SO", False)
+        m_ArtikelInBEVorgaengen_SA = Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("ArtikelInBEVorgaengen_Alles_SA", False)
+        m_ArtikelInBEVorgaengen_XX = Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("ArtikelInBEVorgaengen_Alles_XX", False)
+        m_ArtikelInBEVorgaengen_R = Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("ArtikelInBEVorgaengen_Alles_R", False)
 
         ' If the stored value is True, setting it here raises CheckedChanged, which saves the
         ' value again and reloads the grid. That reload runs while every status box is still
         ' unchecked, so it returns no rows; ShowArtikel reloads afterwards with the full filter.
-        Me.chkMitBewegung.Checked = Belletra.Basis.Vorgaben.VorgabeBool.GetVorgabewert("Artikel_Option_NurMitBewegungenAnzeigen_Alles", False)
+        Me.chkMitBewegung.Checked = Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("Artikel_Option_NurMitBewegungenAnzeigen_Alles", False)
 
         Me.check_Best_AO.Checked = Me.ArtikelInBEVorgaengen_AO
         Me.check_Best_BE.Checked = Me.ArtikelInBEVorgaengen_BE
@@ -498,8 +498,8 @@ Public Class ArtikelDetailsBestellungen_Alles
         End If
         grdBestellungen.SelectRow(e.RowIndex)
         If e.Button = Windows.Forms.MouseButtons.Right Then
-            Dim nPopup As Basis.Forms.PopUp
-            nPopup = New Belletra.Basis.Forms.PopUp(Me.grdBestellungen)
+            Dim nPopup As Quatero.Basis.Forms.PopUp
+            nPopup = New Quatero.Basis.Forms.PopUp(Me.grdBestellungen)
             nPopup.AddItem("Bestellvorgang öffnen", "Werkzeug", AddressOf Me.OpenBestellvorgangAktVorgang)
             nPopup.Show()
 
@@ -530,7 +530,7 @@ Public Class ArtikelDetailsBestellungen_Alles
 
         Dim BestNr As Long = 0
 
-        If Belletra.Basis.Datentypen.UtilString.IsStringLeer(Art) AndAlso m_AktBestVorgangNr > 0 Then
+        If Quatero.Basis.Datentypen.UtilString.IsStringLeer(Art) AndAlso m_AktBestVorgangNr > 0 Then
             BestNr = m_AktBestVorgangNr
         ElseIf m_AktBestVorgangNr_Details > 0 Then
             BestNr = m_AktBestVorgangNr_Details
@@ -545,7 +545,7 @@ Public Class ArtikelDetailsBestellungen_Alles
 
                 '' Accesssfreie Variante
                 Using Access As New Belletra.Bestellbuch.Access.InteropStart
-                    Access.Init(Belletra.Basis.Registry.RegistryStr.RegistryFirma)
+                    Access.Init(Quatero.Basis.Registry.RegistryStr.RegistryFirma)
                     Access.OpenBestellbuchViaVorgangNr(CInt(BestNr))
 
                 End Using
@@ -557,12 +557,12 @@ Public Class ArtikelDetailsBestellungen_Alles
 
                     ' A running Access application is called directly; otherwise the WPF starter
                     ' runs the same function.
-                    If Belletra.Basis.App.AccessApplication IsNot Nothing Then
-                        Belletra.Basis.App.AccessApplication.Run("ActivateAccess")
-                        Belletra.Basis.App.AccessApplication.Run("COM_BestellbuchFilterVorgangNr", BestNr)
+                    If Quatero.Basis.App.AccessApplication IsNot Nothing Then
+                        Quatero.Basis.App.AccessApplication.Run("ActivateAccess")
+                        Quatero.Basis.App.AccessApplication.Run("COM_BestellbuchFilterVorgangNr", BestNr)
                     Else
                         '' WPF Variante,
-                        Dim nAccessStarter As New Belletra.Basis.WPF.BelletraWpfAccessAufruf()
+                        Dim nAccessStarter As New Quatero.Basis.WPF.EvrovanWpfAccessAufruf()
                         nAccessStarter.RunFunctionWithArgs("COM_BestellbuchFilterVorgangNr", BestNr)
                         nAccessStarter = Nothing
                     End If
@@ -616,11 +616,11 @@ Public Class ArtikelDetailsBestellungen_Alles
             If nDa IsNot Nothing AndAlso nDa.Rows.Count = 1 Then
 
                 Me.grpEditData.Visible = True
-                Me.check_Vorgemerkt.Checked = Belletra.Basis.Datentypen.UtilBool.NZ(nDa.Rows(0).Item("Vormerken"))
-                Me.txt_Menge.Text = Belletra.Basis.Datentypen.UtilString.NZ(nDa.Rows(0).Item("Menge"))
-                Me.txt_Bemerkung.Text = Belletra.Basis.Datentypen.UtilString.NZ(nDa.Rows(0).Item("Bemerkung"))
-                Me.txt_MeldeNr.Text = Belletra.Basis.Datentypen.UtilString.NZ(nDa.Rows(0).Item("Rückmeldung"))
-                Me.txt_Partie.Text = Belletra.Basis.Datentypen.UtilString.NZ(nDa.Rows(0).Item("Partie"))
+                Me.check_Vorgemerkt.Checked = Quatero.Basis.Datentypen.UtilBool.NZ(nDa.Rows(0).Item("Vormerken"))
+                Me.txt_Menge.Text = Quatero.Basis.Datentypen.UtilString.NZ(nDa.Rows(0).Item("Menge"))
+                Me.txt_Bemerkung.Text = Quatero.Basis.Datentypen.UtilString.NZ(nDa.Rows(0).Item("Bemerkung"))
+                Me.txt_MeldeNr.Text = Quatero.Basis.Datentypen.UtilString.NZ(nDa.Rows(0).Item("Rückmeldung"))
+                Me.txt_Partie.Text = Quatero.Basis.Datentypen.UtilString.NZ(nDa.Rows(0).Item("Partie"))
             Else
                 Me.grpEditData.Visible = False
             End If
@@ -689,7 +689,7 @@ Public Class ArtikelDetailsBestellungen_Alles
     ''' stores the option and reloads.
     ''' </summary>
     Private Sub chkMitBewegung_CheckedChanged(sender As Object, e As System.EventArgs) Handles chkMitBewegung.CheckedChanged
-        Belletra.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("Artikel_Option_NurMitBewegungenAnzeigen_Alles", Me.chkMitBewegung.Checked)
+        Quatero.Basis.Vorgaben.VorgabeBool.SaveVorgabewert("Artikel_Option_NurMitBewegungenAnzeigen_Alles", Me.chkMitBewegung.Checked)
 
         Me.grdBestSetzen()
     End Sub

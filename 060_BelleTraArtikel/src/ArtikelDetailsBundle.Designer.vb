@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelDetailsBundle
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -24,15 +24,15 @@ Partial Class ArtikelDetailsBundle
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ArtikelDetailsBundle))
-        Me.btnPrev = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnNext = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnPrev = New Quatero.Controls.EvrovanButton()
+        Me.btnNext = New Quatero.Controls.EvrovanButton()
         Me.gbBundle = New System.Windows.Forms.GroupBox()
-        Me.bNavBundle = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavBundle = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.BindingNavigatorDeleteItem = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.cmd_AddEntry = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.grdBundle = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.BindingNavigatorDeleteItem = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.cmd_AddEntry = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.grdBundle = New Quatero.Controls.EvrovanDataGridView()
         Me.KopfArtikelident = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Anzahl = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.EAN = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -72,9 +72,9 @@ Partial Class ArtikelDetailsBundle
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Default_Wert
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'btnNext
         '
@@ -97,9 +97,9 @@ Partial Class ArtikelDetailsBundle
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Default_Wert
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'gbBundle
         '
@@ -158,7 +158,7 @@ Partial Class ArtikelDetailsBundle
         Me.BindingNavigatorDeleteItem.Name = "BindingNavigatorDeleteItem"
         Me.BindingNavigatorDeleteItem.Size = New System.Drawing.Size(23, 22)
         Me.BindingNavigatorDeleteItem.Text = "BelletraSmallToolStripButton1"
-        Me.BindingNavigatorDeleteItem.BelletraImageKey = "Minus"
+        Me.BindingNavigatorDeleteItem.EvrovanImageKey = "Minus"
         '
         'cmd_AddEntry
         '
@@ -168,7 +168,7 @@ Partial Class ArtikelDetailsBundle
         Me.cmd_AddEntry.Name = "cmd_AddEntry"
         Me.cmd_AddEntry.Size = New System.Drawing.Size(23, 22)
         Me.cmd_AddEntry.Text = "BelletraSmallToolStripButton1"
-        Me.cmd_AddEntry.BelletraImageKey = "Plus"
+        Me.cmd_AddEntry.EvrovanImageKey = "Plus"
         '
         'grdBundle
         '
@@ -188,12 +188,12 @@ Partial Class ArtikelDetailsBundle
         Me.grdBundle.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdBundle.Size = New System.Drawing.Size(863, 330)
         Me.grdBundle.TabIndex = 52
-        Me.grdBundle.BelletraDGVColsNotInvisible = Nothing
-        Me.grdBundle.BelletraDGVEditColumns = Nothing
-        Me.grdBundle.BelletraDGVRegistryKey = "ArtikelDetailsBundle_grdBundle"
-        Me.grdBundle.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.RegEntry
-        Me.grdBundle.BelletraDGVShowColumnsMenue = False
-        Me.grdBundle.BelletraEnableSystemContextMenu = False
+        Me.grdBundle.EvrovanDGVColsNotInvisible = Nothing
+        Me.grdBundle.EvrovanDGVEditColumns = Nothing
+        Me.grdBundle.EvrovanDGVRegistryKey = "ArtikelDetailsBundle_grdBundle"
+        Me.grdBundle.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.RegEntry
+        Me.grdBundle.EvrovanDGVShowColumnsMenue = False
+        Me.grdBundle.EvrovanEnableSystemContextMenu = False
         '
         'KopfArtikelident
         '
@@ -282,8 +282,8 @@ Partial Class ArtikelDetailsBundle
         Me.Controls.Add(Me.btnPrev)
         Me.Name = "ArtikelDetailsBundle"
         Me.Text = "ArtikelDetailsBundle"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.gbBundle.ResumeLayout(False)
         CType(Me.bNavBundle, System.ComponentModel.ISupportInitialize).EndInit()
         Me.bNavBundle.ResumeLayout(False)
@@ -293,18 +293,18 @@ Partial Class ArtikelDetailsBundle
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents btnPrev As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnNext As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
     Friend WithEvents gbBundle As GroupBox
-    Friend WithEvents grdBundle As Belletra.Basis.Controls.BelletraDataGridView
-    Friend WithEvents bNavBundle As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents grdBundle As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bNavBundle As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As ToolStripSeparator
     Friend WithEvents bsBundle As BindingSource
     Friend WithEvents ToolTip1 As ToolTip
-    Friend WithEvents BindingNavigatorDeleteItem As Belletra.Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents BindingNavigatorDeleteItem As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents btnEnabledStatus As Button
-    Friend WithEvents cmd_AddEntry As Belletra.Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents cmd_AddEntry As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents KopfArtikelident As DataGridViewTextBoxColumn
     Friend WithEvents Anzahl As DataGridViewTextBoxColumn
     Friend WithEvents EAN As DataGridViewTextBoxColumn

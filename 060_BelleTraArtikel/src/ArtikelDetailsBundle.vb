@@ -2,19 +2,19 @@ Public Class ArtikelDetailsBundle
     Implements IArtikelDetailForm
     Private m_Artikel As Artikel
     Private m_MainForm As ArtikelMain
-    Private m_SqlRe As Belletra.Basis.Datenbank.SqlConnectResult
+    Private m_SqlRe As Quatero.Basis.Datenbank.SqlConnectResult
     Private m_SQLMwst As DataTable
 
 
     Public Sub New(nArtikel As Artikel, nMainForm As ArtikelMain)
         InitializeComponent()
-        BelletraFormAutoBackColorEnabled = False
-        BelletraFormControlsEnabledSetzen = True
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
-        BelletraFormMouseDownEnabled = True
+        EvrovanFormAutoBackColorEnabled = False
+        EvrovanFormControlsEnabledSetzen = True
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
+        EvrovanFormMouseDownEnabled = True
         Me.BackColor = Color.Transparent
-        BelletraFormTabWithEnterExcludeControls.Add(btnNext)
+        EvrovanFormTabWithEnterExcludeControls.Add(btnNext)
 
         m_Artikel = nArtikel
         m_MainForm = nMainForm
@@ -118,7 +118,7 @@ Public Class ArtikelDetailsBundle
 
     End Sub
 
-    Public Property SqlRe As Belletra.Basis.Datenbank.SqlConnectResult Implements IArtikelDetailForm.SqlRe
+    Public Property SqlRe As Quatero.Basis.Datenbank.SqlConnectResult Implements IArtikelDetailForm.SqlRe
 
 
     Private Sub gbSchlagworte_EnabledChanged(sender As Object, e As EventArgs) Handles gbBundle.EnabledChanged
@@ -146,7 +146,7 @@ Public Class ArtikelDetailsBundle
         Löschen()
     End Sub
     Private Sub Löschen()
-        If Belletra.Basis.Forms.BelletraMsgBox.Show("Aktuellen Datensatz wirklich löschen?", CType(21114, Belletra.Basis.Forms.BelletraMsgBoxStyle), "Löschen", "Nicht löschen", "ArtikelDetailsBundle", "Löschen", "Frage") = Belletra.Basis.Forms.BelletraMsgBoxResult.Yes Then
+        If Quatero.Basis.Forms.EvrovanMsgBox.Show("Aktuellen Datensatz wirklich löschen?", CType(21114, Quatero.Basis.Forms.EvrovanMsgBoxStyle), "Löschen", "Nicht löschen", "ArtikelDetailsBundle", "Löschen", "Frage") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
             bsBundle.RemoveCurrent()
             setDeleteItemsEnabled()
         End If

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelDetailsDiagrams
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -29,8 +29,8 @@ Partial Class ArtikelDetailsDiagrams
         Me.chart = New System.Windows.Forms.DataVisualization.Charting.Chart()
         Me.cmb_StatistikAuswahl = New System.Windows.Forms.ComboBox()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.btnPrev = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnNext = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnPrev = New Quatero.Controls.EvrovanButton()
+        Me.btnNext = New Quatero.Controls.EvrovanButton()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.cmd_Start = New System.Windows.Forms.Button()
         CType(Me.chart, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -97,9 +97,9 @@ Partial Class ArtikelDetailsDiagrams
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Klein
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'btnNext
         '
@@ -122,9 +122,9 @@ Partial Class ArtikelDetailsDiagrams
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Klein
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'GroupBox1
         '
@@ -167,8 +167,8 @@ Partial Class ArtikelDetailsDiagrams
         Me.Controls.Add(Me.btnNext)
         Me.Name = "ArtikelDetailsDiagrams"
         Me.Text = "ArtikelDetailsDiagrams"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         CType(Me.chart, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
@@ -179,8 +179,8 @@ Partial Class ArtikelDetailsDiagrams
     Friend WithEvents chart As DataVisualization.Charting.Chart
     Friend WithEvents cmb_StatistikAuswahl As ComboBox
     Friend WithEvents Label1 As Label
-    Friend WithEvents btnPrev As Basis.Controls.BelletraButton
-    Friend WithEvents btnNext As Basis.Controls.BelletraButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
     Friend WithEvents GroupBox1 As GroupBox
     Friend WithEvents cmd_Start As Button
 End Class

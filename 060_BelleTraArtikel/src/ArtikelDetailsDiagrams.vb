@@ -1,6 +1,6 @@
 Imports System.Windows.Forms.DataVisualization.Charting
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Forms
 Imports BelleTra.Artikel.Allgemein
 
 ''' <summary>
@@ -23,18 +23,18 @@ Public Class ArtikelDetailsDiagrams
     Sub New(nArtikel As Artikel, nMainForm As ArtikelMain)
         InitializeComponent()
 
-        BelletraFormAutoBackColorEnabled = False
-        BelletraFormControlsEnabledSetzen = True
-        BelletraFormMouseDownEnabled = True
+        EvrovanFormAutoBackColorEnabled = False
+        EvrovanFormControlsEnabledSetzen = True
+        EvrovanFormMouseDownEnabled = True
 
         Me.BackColor = Color.Transparent
 
 
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(cmd_Start)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(cmb_StatistikAuswahl)
-        BelletraFormTabWithEnterExcludeControls.Add(btnNext)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(cmd_Start)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(cmb_StatistikAuswahl)
+        EvrovanFormTabWithEnterExcludeControls.Add(btnNext)
 
 
         m_Artikel = nArtikel

@@ -1,5 +1,5 @@
 Partial Public Class ArtikelDetailsHauptdaten
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
     Implements IArtikelDetailForm
 
 
@@ -19,43 +19,43 @@ Partial Public Class ArtikelDetailsHauptdaten
         InitializeComponent()
 
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
-        Me.BelletraFormAutoBackColorEnabled = False
+        Me.EvrovanFormAutoBackColorEnabled = False
 
         ' Controls added to ControlsDoNotEnabledSetzen below are kept out of the form-wide enabled
         ' switching, so they keep their own enabled state.
-        Me.BelletraFormControlsEnabledSetzen = True
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
+        Me.EvrovanFormControlsEnabledSetzen = True
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
 
         'Artikeldaten_Details
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txt_BestellAnzahl)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txtArtikelident)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txt_ISBNFormatiert)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txt_AOAnzahl)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txt_BestellAnzahl)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txtArtikelident)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txt_ISBNFormatiert)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txt_AOAnzahl)
 
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txt_Verplant)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txt_Disponibel)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txt_Abholfach)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txt_BestandAnzeige)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txt_Spanne)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(cmb_Bestellt)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txt_Bestand)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txt_Verplant)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txt_Disponibel)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txt_Abholfach)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txt_BestandAnzeige)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txt_Spanne)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(cmb_Bestellt)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(txt_Bestand)
 
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(cmd_CoverHolen)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(cmd_CoverLöschen)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(cmd_CoverHolen)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(cmd_CoverLöschen)
 
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(imgVKBLockiert)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(imgVKBLockiert)
 
 
         ' These controls are left out of Enter-as-Tab handling.
-        Me.BelletraFormTabWithEnterExcludeControls.Add(txtArtikelNummer)
-        Me.BelletraFormTabWithEnterExcludeControls.Add(txt_ISBNFormatiert)
+        Me.EvrovanFormTabWithEnterExcludeControls.Add(txtArtikelNummer)
+        Me.EvrovanFormTabWithEnterExcludeControls.Add(txt_ISBNFormatiert)
 
-        Me.BelletraFormMouseDownEnabled = True
+        Me.EvrovanFormMouseDownEnabled = True
 
         Me.BackColor = Color.Transparent
 
-        Me.BelletraFormTabWithEnterExcludeControls.Add(Me.btnNext)
+        Me.EvrovanFormTabWithEnterExcludeControls.Add(Me.btnNext)
 
         ' While this flag is True, loadVerlagSource and loadVerlagOrgSource fetch at most one row
         ' and leave their m_load...Source flags False. That keeps opening the form cheap, and the

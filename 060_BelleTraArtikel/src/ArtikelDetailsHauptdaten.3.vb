@@ -1,13 +1,13 @@
 Imports Belletra.Artikel.Reservierung
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datenbank
 
 Imports BelleTra.Artikel.Allgemein
 Imports System.Drawing
 
 Partial Public Class ArtikelDetailsHauptdaten
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
     Implements IArtikelDetailForm
 
 #Region "Member"
@@ -90,8 +90,8 @@ Partial Public Class ArtikelDetailsHauptdaten
 
                     ' OrElse short-circuits, so while creating an article the group is blocked
                     ' without showing the dialog.
-                    If m_MainForm.AnsichtStatus = ArtikeluebersichtStatus.Anlegen OrElse BelletraMsgBox.Show("Warengruppe für den Import.", BelletraMsgBoxStyle.YesNo, "Blockieren", "Nicht blockieren", "ArtikelDetailsHauptdaten", "WarGrblockieren",
-                                                       "Warengruppe Blockade") = BelletraMsgBoxResult.Yes Then
+                    If m_MainForm.AnsichtStatus = ArtikeluebersichtStatus.Anlegen OrElse EvrovanMsgBox.Show("Warengruppe für den Import.", EvrovanMsgBoxStyle.ButtonYesNo, "Blockieren", "Nicht blockieren", "ArtikelDetailsHauptdaten", "WarGrblockieren",
+                                                       "Warengruppe Blockade") = EvrovanMsgBoxResult.EvrovanYes Then
 
                         m_MainForm.bsArt.DataSource.Rows(0).Item("Warengruppe_Blockieren") = True
                         m_Artikel.Warengruppe_Blockieren = True
@@ -144,7 +144,7 @@ Partial Public Class ArtikelDetailsHauptdaten
     End Sub
 
     Private Sub imgVKBLockiert_Click(sender As Object, e As EventArgs) Handles imgVKBLockiert.Click
-        BelletraMsgBox.Show("Der VK dieses Artikels ist blockiert", BelletraMsgBoxStyle.OK)
+        EvrovanMsgBox.Show("Der VK dieses Artikels ist blockiert", EvrovanMsgBoxStyle.ButtonOKOnly)
     End Sub
 
     Private Sub CmbVerlagOrg_Enter(sender As Object, e As EventArgs) Handles cmbVerlagOrg.Enter

@@ -1,67 +1,67 @@
 Partial Class ArtikelDetailsHauptdaten
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     Friend WithEvents ToolTip1 As ToolTip
-    Friend WithEvents btnPrev As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnNext As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
     Friend WithEvents grp_Grunddaten As GroupBox
     Friend WithEvents grp_Preise As GroupBox
     Friend WithEvents grp_Lager As GroupBox
     Friend WithEvents labelWrGrIndex As Label
     Friend WithEvents labelWrGr As Label
     Friend WithEvents labelUntertitel As Label
-    Friend WithEvents txt_Untertitel As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txt_Untertitel As Quatero.Controls.EvrovanTextBox
     Friend WithEvents labelAutor As Label
-    Friend WithEvents cmb_Autor As Belletra.Basis.Controls.BelletraComboBox
-    Friend WithEvents txt_Titel As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents cmb_Autor As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents txt_Titel As Quatero.Controls.EvrovanTextBox
     Friend WithEvents labelTitel As Label
-    Friend WithEvents cmb_MWST As Belletra.Basis.Controls.BelletraComboBox
+    Friend WithEvents cmb_MWST As Quatero.Controls.EvrovanComboBox
     Friend WithEvents labelMwSt As Label
     Friend WithEvents labelAbholfach As Label
     Friend WithEvents labelDispo As Label
     Friend WithEvents labelVerpl As Label
-    Friend WithEvents cmb_Bestellt As Belletra.Basis.Controls.BelletraComboBox
-    Friend WithEvents txt_Bestand As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents cmb_Bestellt As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents txt_Bestand As Quatero.Controls.EvrovanTextBox
     Friend WithEvents labelBestand As Label
     Friend WithEvents labelProz As Label
     Friend WithEvents labelVK As Label
     Friend WithEvents lblSpanne As Label
-    Friend WithEvents txt_NettoEK As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txt_NettoEK As Quatero.Controls.EvrovanTextBox
     Friend WithEvents lblNettoEK As Label
-    Friend WithEvents txt_VK_Anzeige As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txt_VK_Anzeige As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label1 As Label
-    Friend WithEvents txt_VK As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txt_Spanne As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txt_Abholfach As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txt_Disponibel As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txt_Verplant As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txt_BestellAnzahl As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txt_VK As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txt_Spanne As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txt_Abholfach As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txt_Disponibel As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txt_Verplant As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txt_BestellAnzahl As Quatero.Controls.EvrovanTextBox
     Friend WithEvents pic_Cover As PictureBox
-    Friend WithEvents cmd_CoverHolen As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents cmd_CoverLöschen As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents cmd_CoverHolen As Quatero.Controls.EvrovanButton
+    Friend WithEvents cmd_CoverLöschen As Quatero.Controls.EvrovanButton
     Friend WithEvents check_EindeutigeZuweisung As CheckBox
     Friend WithEvents check_BratavanRegal As CheckBox
     Friend WithEvents GroupBox1 As GroupBox
     Friend WithEvents chart_EKVK As System.Windows.Forms.DataVisualization.Charting.Chart
     Friend WithEvents bsWarGr As BindingSource
     Friend WithEvents bsWarGrIndex As BindingSource
-    Friend WithEvents cmb_WarGrIndex As Belletra.Basis.Controls.BelletraMCComboBox
-    Friend WithEvents cmb_WarGr As Belletra.Basis.Controls.BelletraMCComboBox
+    Friend WithEvents cmb_WarGrIndex As Quatero.Controls.EvrovanMCComboBox
+    Friend WithEvents cmb_WarGr As Quatero.Controls.EvrovanMCComboBox
     Friend WithEvents labelWarGrDesc As Label
     Friend WithEvents labelWarGrIndexDesc As Label
-    Friend WithEvents txt_AOAnzahl As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txt_Bundle As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txt_BestandAnzeige As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txt_AOAnzahl As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txt_Bundle As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txt_BestandAnzeige As Quatero.Controls.EvrovanTextBox
     Friend WithEvents grpStatistik As GroupBox
     Friend WithEvents lbl_Artikelumsatz_Werte As Label
     Friend WithEvents lblArtikelumsatz_Info As Label
     Friend WithEvents PictureBox1 As PictureBox
-    Friend WithEvents txtArtikelNummer As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtArtikelNummer As Quatero.Controls.EvrovanTextBox
     Friend WithEvents lblArtikelNummer As Label
     Friend WithEvents labelEKVK As Label
-    Friend WithEvents txtVKDatum As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtEKDatum As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtVKDatum As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtEKDatum As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label2 As Label
-    Friend WithEvents txtErscheinungsjahr As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtErscheinungsjahr As Quatero.Controls.EvrovanTextBox
     Friend WithEvents labelErschJahr As Label
 End Class

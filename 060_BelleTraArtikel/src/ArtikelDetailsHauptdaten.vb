@@ -1,40 +1,40 @@
 Imports BelleTra.Artikel.Daten
 Imports lorreZo
-Imports Belletra.Basis
+Imports Quatero.Basis
 Imports Belletra.Basis.Data.Datenhaltung
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Forms
 Imports Belletra.Reservierung
 Imports Belletra.Faktura.Access
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public Class ArtikelDetailsHauptdaten
-    Inherits BelletraForm
+    Inherits EvrovanForm
     Implements IArtikelDetailForm
 
     'Wird vom Windows Form-Designer benötigt.
     Private components As System.ComponentModel.IContainer
 
     Friend WithEvents labelEinband As Label
-    Friend WithEvents txtEinband As Basis.Controls.BelletraTextBox
-    Friend WithEvents cmbVerlagOrg As Basis.Controls.BelletraComboBox
+    Friend WithEvents txtEinband As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents cmbVerlagOrg As Quatero.Controls.EvrovanComboBox
     Friend WithEvents lblVerlag As Label
-    Friend WithEvents cmd_VerlageBearbeiten As Basis.Controls.BelletraButton
+    Friend WithEvents cmd_VerlageBearbeiten As Quatero.Controls.EvrovanButton
     Friend WithEvents labelVerlag As Label
-    Friend WithEvents cmbVerlagszusammenschluss As Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbVerlagszusammenschluss As Quatero.Controls.EvrovanComboBox
     Friend WithEvents lblAuslieferung As Label
-    Friend WithEvents cmbAuslieferung As Basis.Controls.BelletraComboBox
-    Friend WithEvents imgVKBLockiert As Basis.Controls.BelletraButton
+    Friend WithEvents cmbAuslieferung As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents imgVKBLockiert As Quatero.Controls.EvrovanButton
     Friend WithEvents Label3 As Label
-    Friend WithEvents txtArtikelident As Basis.Controls.BelletraTextBox
+    Friend WithEvents txtArtikelident As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label4 As Label
-    Friend WithEvents txt_ISBNFormatiert As Basis.Controls.BelletraTextBox
+    Friend WithEvents txt_ISBNFormatiert As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label5 As Label
-    Friend WithEvents txtDispo_Bemerkung As Basis.Controls.BelletraTextBox
-    Friend WithEvents cmbMengenEinheit As Basis.Controls.BelletraMCComboBox
+    Friend WithEvents txtDispo_Bemerkung As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents cmbMengenEinheit As Quatero.Controls.EvrovanMCComboBox
     Friend WithEvents Label6 As Label
-    Friend WithEvents txt_Verplant_Abo As Basis.Controls.BelletraTextBox
-    Friend WithEvents txt_Verplant_Normal As Basis.Controls.BelletraTextBox
+    Friend WithEvents txt_Verplant_Abo As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txt_Verplant_Normal As Quatero.Controls.EvrovanTextBox
 
 #Region "Globale Variablen"
 

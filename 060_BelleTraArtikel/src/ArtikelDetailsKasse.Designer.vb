@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelDetailsKasse
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -24,24 +24,24 @@ Partial Class ArtikelDetailsKasse
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ArtikelDetailsKasse))
-        Dim BelletraDataGridViewDefaultColumn50 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn51 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn52 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn53 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn54 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn55 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn56 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn57 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn58 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Me.btnPrev = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnNext = New Belletra.Basis.Controls.BelletraButton()
+        Dim BelletraDataGridViewDefaultColumn50 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn51 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn52 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn53 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn54 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn55 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn56 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn57 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn58 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Me.btnPrev = New Quatero.Controls.EvrovanButton()
+        Me.btnNext = New Quatero.Controls.EvrovanButton()
         Me.grp_Kassenbelege = New System.Windows.Forms.GroupBox()
-        Me.SummenKasse = New Belletra.Controls.DataGridViewFooter()
-        Me.grdKassenbelege = New Belletra.Basis.Controls.BelletraDataGridView()
-        Me.bNavKasse = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.SummenKasse = New Quatero.Controls.DataGridViewFooter()
+        Me.grdKassenbelege = New Quatero.Controls.EvrovanDataGridView()
+        Me.bNavKasse = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.cmd_Drucken = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
+        Me.cmd_Drucken = New Quatero.Controls.EvrovanSmallToolStripButton()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.bsKasse = New System.Windows.Forms.BindingSource(Me.components)
         Me.lbl_Selektierte_Summe = New System.Windows.Forms.ToolStripLabel()
@@ -74,9 +74,9 @@ Partial Class ArtikelDetailsKasse
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.small
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'btnNext
         '
@@ -99,9 +99,9 @@ Partial Class ArtikelDetailsKasse
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.small
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'grp_Kassenbelege
         '
@@ -151,7 +151,7 @@ Partial Class ArtikelDetailsKasse
         Me.grdKassenbelege.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdKassenbelege.Size = New System.Drawing.Size(737, 327)
         Me.grdKassenbelege.TabIndex = 55
-        Me.grdKassenbelege.BelletraDGVColsNotInvisible = Nothing
+        Me.grdKassenbelege.EvrovanDGVColsNotInvisible = Nothing
         BelletraDataGridViewDefaultColumn50.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn50.Name = "BelegNr"
         BelletraDataGridViewDefaultColumn51.DisplayIndex = 0
@@ -171,20 +171,20 @@ Partial Class ArtikelDetailsKasse
         BelletraDataGridViewDefaultColumn57.Name = "VK"
         BelletraDataGridViewDefaultColumn58.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn58.Name = "Gesamt"
-        Me.grdKassenbelege.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn50)
-        Me.grdKassenbelege.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn51)
-        Me.grdKassenbelege.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn52)
-        Me.grdKassenbelege.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn53)
-        Me.grdKassenbelege.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn54)
-        Me.grdKassenbelege.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn55)
-        Me.grdKassenbelege.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn56)
-        Me.grdKassenbelege.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn57)
-        Me.grdKassenbelege.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn58)
-        Me.grdKassenbelege.BelletraDGVEditColumns = Nothing
-        Me.grdKassenbelege.BelletraDGVRegistryKey = "ArtikelDetailsKasse_grdKassenbelege"
-        Me.grdKassenbelege.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.[Default]
-        Me.grdKassenbelege.BelletraDGVShowColumnsMenue = False
-        Me.grdKassenbelege.BelletraEnableSystemContextMenu = False
+        Me.grdKassenbelege.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn50)
+        Me.grdKassenbelege.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn51)
+        Me.grdKassenbelege.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn52)
+        Me.grdKassenbelege.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn53)
+        Me.grdKassenbelege.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn54)
+        Me.grdKassenbelege.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn55)
+        Me.grdKassenbelege.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn56)
+        Me.grdKassenbelege.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn57)
+        Me.grdKassenbelege.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn58)
+        Me.grdKassenbelege.EvrovanDGVEditColumns = Nothing
+        Me.grdKassenbelege.EvrovanDGVRegistryKey = "ArtikelDetailsKasse_grdKassenbelege"
+        Me.grdKassenbelege.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Default
+        Me.grdKassenbelege.EvrovanDGVShowColumnsMenue = False
+        Me.grdKassenbelege.EvrovanEnableSystemContextMenu = False
         '
         'bNavKasse
         '
@@ -228,7 +228,7 @@ Partial Class ArtikelDetailsKasse
         Me.cmd_Drucken.Name = "cmd_Drucken"
         Me.cmd_Drucken.Size = New System.Drawing.Size(139, 22)
         Me.cmd_Drucken.Text = "Kassenbeleg Drucken"
-        Me.cmd_Drucken.BelletraImageKey = "Drucken"
+        Me.cmd_Drucken.EvrovanImageKey = "Drucken"
         '
         'lbl_Selektierte_Summe
         '
@@ -254,8 +254,8 @@ Partial Class ArtikelDetailsKasse
         Me.Controls.Add(Me.btnNext)
         Me.Name = "ArtikelDetailsKasse"
         Me.Text = "ArtikelDeatailsVerarb"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.grp_Kassenbelege.ResumeLayout(False)
         CType(Me.grdKassenbelege, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.bNavKasse, System.ComponentModel.ISupportInitialize).EndInit()
@@ -265,17 +265,17 @@ Partial Class ArtikelDetailsKasse
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents btnPrev As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnNext As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
     Friend WithEvents grp_Kassenbelege As System.Windows.Forms.GroupBox
-    Friend WithEvents grdKassenbelege As Belletra.Basis.Controls.BelletraDataGridView
-    Friend WithEvents bNavKasse As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents grdKassenbelege As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bNavKasse As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents bsKasse As System.Windows.Forms.BindingSource
-    Friend WithEvents cmd_Drucken As Belletra.Basis.Controls.BelletraSmallToolStripButton
-    Friend WithEvents SummenKasse As Belletra.Controls.DataGridViewFooter
+    Friend WithEvents cmd_Drucken As Quatero.Controls.EvrovanSmallToolStripButton
+    Friend WithEvents SummenKasse As Quatero.Controls.DataGridViewFooter
     Friend WithEvents lbl_Selektierte_Summe As System.Windows.Forms.ToolStripLabel
     Friend WithEvents lbl_Selektierte As System.Windows.Forms.ToolStripLabel
 End Class

@@ -1,7 +1,7 @@
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Forms
 
 Public Class ArtikelDetailsKasse
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
     Implements Allgemein.IArtikelDetailForm
 
     Private m_Artikel As Artikel
@@ -13,13 +13,13 @@ Public Class ArtikelDetailsKasse
     ''' </summary>
     Public Sub New(ByVal nArtikel As Artikel, ByVal nMainForm As ArtikelMain)
         InitializeComponent()
-        BelletraFormAutoBackColorEnabled = False
-        BelletraFormControlsEnabledSetzen = True
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
-        BelletraFormMouseDownEnabled = True
+        EvrovanFormAutoBackColorEnabled = False
+        EvrovanFormControlsEnabledSetzen = True
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
+        EvrovanFormMouseDownEnabled = True
         BackColor = Color.Transparent
-        BelletraFormTabWithEnterExcludeControls.Add(btnNext)
+        EvrovanFormTabWithEnterExcludeControls.Add(btnNext)
         m_Artikel = nArtikel
         m_MainForm = nMainForm
     End Sub
@@ -99,7 +99,7 @@ Public Class ArtikelDetailsKasse
     Public Property Artikel As Artikel Implements Allgemein.IArtikelDetailForm.Artikel
     Public Sub RefreshAfterCancel() Implements Allgemein.IArtikelDetailForm.RefreshAfterCancel
     End Sub
-    Public Property SqlRe As Belletra.Basis.Datenbank.SqlConnectResult Implements Allgemein.IArtikelDetailForm.SqlRe
+    Public Property SqlRe As Quatero.Basis.Datenbank.SqlConnectResult Implements Allgemein.IArtikelDetailForm.SqlRe
 #End Region
 
     Private Sub cmd_Drucken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_Drucken.Click
@@ -108,14 +108,14 @@ Public Class ArtikelDetailsKasse
         ' does nothing.
         If m_BelegNr > 0 Then
             ' A missing BelegArt yields 0, so nRechnung stays False.
-            Dim BelegArt As Integer = CInt(Basis.Datentypen.UtilString.NZ(Basis.Datenbank.SQLConnect.DLookUp("BelegArt", "KassenBelege", "BelegNr=" & m_BelegNr), 0))
+            Dim BelegArt As Integer = CInt(Quatero.Basis.Datentypen.UtilString.NZ(Quatero.Basis.Datenbank.SQLConnect.DLookUp("BelegArt", "KassenBelege", "BelegNr=" & m_BelegNr), 0))
             Dim nRechnung As Boolean = (BelegArt = 3)
             Dim nRID As Integer = m_KassenNr
-            Select Case BelletraMsgBox.Show("Soll der Kassenbeleg als Vorschau angezeigt werden?", BelletraMsgBoxStyle.Question + BelletraMsgBoxStyle.Button_Ja + BelletraMsgBoxStyle.Button_Nein,
+            Select Case EvrovanMsgBox.Show("Soll der Kassenbeleg als Vorschau angezeigt werden?", EvrovanMsgBoxStyle.PictureInformation + EvrovanMsgBoxStyle.Button_Ja + EvrovanMsgBoxStyle.Button_Nein,
                                     "Vorschau anzeigen", "Kassenbeleg drucken", "Beleg nachdrucken")
-                Case BelletraMsgBoxResult.Yes
+                Case EvrovanMsgBoxResult.EvrovanYes
                     nVorschau = True
-                Case BelletraMsgBoxResult.No
+                Case EvrovanMsgBoxResult.EvrovanNo
                     nVorschau = False
                 ' Any answer other than Yes or No cancels without printing.
                 Case Else
@@ -131,8 +131,8 @@ Public Class ArtikelDetailsKasse
             Try
                 ' If reading a cell fails, the numbers from the previously entered row stay in
                 ' place.
-                m_BelegNr = Basis.Datentypen.UtilInt.NZ(grdKassenbelege.Rows(e.RowIndex).Cells("BelegNr").Value)
-                m_KassenNr = Basis.Datentypen.UtilInt.NZ(grdKassenbelege.Rows(e.RowIndex).Cells("KassenNr").Value)
+                m_BelegNr = Quatero.Basis.Datentypen.UtilInt.NZ(grdKassenbelege.Rows(e.RowIndex).Cells("BelegNr").Value)
+                m_KassenNr = Quatero.Basis.Datentypen.UtilInt.NZ(grdKassenbelege.Rows(e.RowIndex).Cells("KassenNr").Value)
             Catch ex As Exception
             End Try
         End If
@@ -144,7 +144,7 @@ Public Class ArtikelDetailsKasse
     Private Sub grdKassenbelege_CellMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles grdKassenbelege.CellMouseDown
         If e.Button = System.Windows.Forms.MouseButtons.Right And e.RowIndex >= 0 Then
             grdKassenbelege.SelectRow(e.RowIndex)
-            Dim nPopUp As Belletra.Basis.Forms.PopUp = New Belletra.Basis.Forms.PopUp(grdKassenbelege)
+            Dim nPopUp As Quatero.Basis.Forms.PopUp = New Quatero.Basis.Forms.PopUp(grdKassenbelege)
             Try
                 ' An empty cell makes ToString throw. The popup then opens without the standard
                 ' items, because Show is outside the Try.

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelDetailsLagerBuchungen
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -27,18 +27,18 @@ Partial Class ArtikelDetailsLagerBuchungen
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ArtikelDetailsLagerBuchungen))
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.btnEnabledStatus = New System.Windows.Forms.Button()
-        Me.bNavLagerBuchungen = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavLagerBuchungen = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.grdLagerBuchungen = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.grdLagerBuchungen = New Quatero.Controls.EvrovanDataGridView()
         Me.Datum = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.BestandAlt = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.BestandNeu = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Menge = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Bemerkung = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Mitarbeiter = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.btnPrev = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnNext = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnPrev = New Quatero.Controls.EvrovanButton()
+        Me.btnNext = New Quatero.Controls.EvrovanButton()
         Me.bsLagerBuchungen = New System.Windows.Forms.BindingSource(Me.components)
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
@@ -47,11 +47,11 @@ Partial Class ArtikelDetailsLagerBuchungen
         Me.cmbKorekturgrund = New System.Windows.Forms.ComboBox()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.cmd_Bestand_auf_0 = New Belletra.Basis.Controls.BelletraButton()
-        Me.cmd_Buchen = New Belletra.Basis.Controls.BelletraButton()
-        Me.txt_Bemerkung = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txt_BuchungsMenge = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.btnBuchungsgrundHinzufügen = New Belletra.Basis.Controls.BelletraButton()
+        Me.cmd_Bestand_auf_0 = New Quatero.Controls.EvrovanButton()
+        Me.cmd_Buchen = New Quatero.Controls.EvrovanButton()
+        Me.txt_Bemerkung = New Quatero.Controls.EvrovanTextBox()
+        Me.txt_BuchungsMenge = New Quatero.Controls.EvrovanTextBox()
+        Me.btnBuchungsgrundHinzufügen = New Quatero.Controls.EvrovanButton()
         Me.GroupBox1.SuspendLayout()
         CType(Me.bNavLagerBuchungen, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.bNavLagerBuchungen.SuspendLayout()
@@ -143,11 +143,11 @@ Partial Class ArtikelDetailsLagerBuchungen
         Me.grdLagerBuchungen.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdLagerBuchungen.Size = New System.Drawing.Size(761, 323)
         Me.grdLagerBuchungen.TabIndex = 6
-        Me.grdLagerBuchungen.BelletraDGVColsNotInvisible = Nothing
-        Me.grdLagerBuchungen.BelletraDGVEditColumns = Nothing
-        Me.grdLagerBuchungen.BelletraDGVRegistryKey = "ArtikelDetailsLagerBuchungen"
-        Me.grdLagerBuchungen.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.ControlOptions Or Belletra.Basis.Controls.BelletraDataGridViewSaveOption.SpaltenSortierungMitSpeichern
-        Me.grdLagerBuchungen.BelletraEnableSystemContextMenu = False
+        Me.grdLagerBuchungen.EvrovanDGVColsNotInvisible = Nothing
+        Me.grdLagerBuchungen.EvrovanDGVEditColumns = Nothing
+        Me.grdLagerBuchungen.EvrovanDGVRegistryKey = "ArtikelDetailsLagerBuchungen"
+        Me.grdLagerBuchungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.ControlOptions Or Quatero.Controls.EvrovanDataGridViewSaveOption.SpaltenSortierungMitSpeichern
+        Me.grdLagerBuchungen.EvrovanEnableSystemContextMenu = False
         '
         'Datum
         '
@@ -227,9 +227,9 @@ Partial Class ArtikelDetailsLagerBuchungen
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'btnNext
         '
@@ -252,9 +252,9 @@ Partial Class ArtikelDetailsLagerBuchungen
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'GroupBox2
         '
@@ -340,9 +340,9 @@ Partial Class ArtikelDetailsLagerBuchungen
         Me.cmd_Bestand_auf_0.Belletra_BorderRadius = 0
         Me.cmd_Bestand_auf_0.Belletra_BorderSize = 1
         Me.cmd_Bestand_auf_0.Belletra_UseCustomFlatDesign = False
-        Me.cmd_Bestand_auf_0.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.cmd_Bestand_auf_0.BelletraClickOnEnter = False
-        Me.cmd_Bestand_auf_0.BelletraImageKey = Nothing
+        Me.cmd_Bestand_auf_0.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.cmd_Bestand_auf_0.EvrovanClickOnEnter = False
+        Me.cmd_Bestand_auf_0.EvrovanImageKey = Nothing
         '
         'cmd_Buchen
         '
@@ -363,9 +363,9 @@ Partial Class ArtikelDetailsLagerBuchungen
         Me.cmd_Buchen.Belletra_BorderRadius = 0
         Me.cmd_Buchen.Belletra_BorderSize = 1
         Me.cmd_Buchen.Belletra_UseCustomFlatDesign = False
-        Me.cmd_Buchen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.cmd_Buchen.BelletraClickOnEnter = False
-        Me.cmd_Buchen.BelletraImageKey = Nothing
+        Me.cmd_Buchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.cmd_Buchen.EvrovanClickOnEnter = False
+        Me.cmd_Buchen.EvrovanImageKey = Nothing
         '
         'txt_Bemerkung
         '
@@ -374,16 +374,16 @@ Partial Class ArtikelDetailsLagerBuchungen
         Me.txt_Bemerkung.Name = "txt_Bemerkung"
         Me.txt_Bemerkung.Size = New System.Drawing.Size(181, 21)
         Me.txt_Bemerkung.TabIndex = 2
-        Me.txt_Bemerkung.BelletraDataBoundProzentBox = False
-        Me.txt_Bemerkung.BelletraFormatEnabled = False
-        Me.txt_Bemerkung.BelletraFormatString = "#,##0.00"
-        Me.txt_Bemerkung.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.StringFormat
-        Me.txt_Bemerkung.BelletraOnFocusCursorOnTextEnd = False
-        Me.txt_Bemerkung.BelletraOnFocusTextSelected = False
-        Me.txt_Bemerkung.BelletraProzentAusgabeAktivieren = False
-        Me.txt_Bemerkung.BelletraProzentText = "0,00000"
-        Me.txt_Bemerkung.BelletraSetDefaultValue = True
-        Me.txt_Bemerkung.BelletraWinContextMenuEnabled = True
+        Me.txt_Bemerkung.EvrovanDataBoundProzentBox = False
+        Me.txt_Bemerkung.EvrovanFormatEnabled = False
+        Me.txt_Bemerkung.EvrovanFormatString = "#,##0.00"
+        Me.txt_Bemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txt_Bemerkung.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txt_Bemerkung.EvrovanOnFocusTextSelected = False
+        Me.txt_Bemerkung.EvrovanProzentAusgabeAktivieren = False
+        Me.txt_Bemerkung.EvrovanProzentText = "0,00000"
+        Me.txt_Bemerkung.EvrovanSetDefaultValue = True
+        Me.txt_Bemerkung.EvrovanWinContextMenuEnabled = True
         '
         'txt_BuchungsMenge
         '
@@ -393,16 +393,16 @@ Partial Class ArtikelDetailsLagerBuchungen
         Me.txt_BuchungsMenge.Size = New System.Drawing.Size(94, 21)
         Me.txt_BuchungsMenge.TabIndex = 0
         Me.txt_BuchungsMenge.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txt_BuchungsMenge.BelletraDataBoundProzentBox = False
-        Me.txt_BuchungsMenge.BelletraFormatEnabled = False
-        Me.txt_BuchungsMenge.BelletraFormatString = "#,##0.00"
-        Me.txt_BuchungsMenge.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.StringFormat
-        Me.txt_BuchungsMenge.BelletraOnFocusCursorOnTextEnd = False
-        Me.txt_BuchungsMenge.BelletraOnFocusTextSelected = False
-        Me.txt_BuchungsMenge.BelletraProzentAusgabeAktivieren = False
-        Me.txt_BuchungsMenge.BelletraProzentText = "0,00000"
-        Me.txt_BuchungsMenge.BelletraSetDefaultValue = True
-        Me.txt_BuchungsMenge.BelletraWinContextMenuEnabled = True
+        Me.txt_BuchungsMenge.EvrovanDataBoundProzentBox = False
+        Me.txt_BuchungsMenge.EvrovanFormatEnabled = False
+        Me.txt_BuchungsMenge.EvrovanFormatString = "#,##0.00"
+        Me.txt_BuchungsMenge.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txt_BuchungsMenge.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txt_BuchungsMenge.EvrovanOnFocusTextSelected = False
+        Me.txt_BuchungsMenge.EvrovanProzentAusgabeAktivieren = False
+        Me.txt_BuchungsMenge.EvrovanProzentText = "0,00000"
+        Me.txt_BuchungsMenge.EvrovanSetDefaultValue = True
+        Me.txt_BuchungsMenge.EvrovanWinContextMenuEnabled = True
         '
         'btnBuchungsgrundHinzufügen
         '
@@ -424,9 +424,9 @@ Partial Class ArtikelDetailsLagerBuchungen
         Me.btnBuchungsgrundHinzufügen.Belletra_BorderRadius = 0
         Me.btnBuchungsgrundHinzufügen.Belletra_BorderSize = 1
         Me.btnBuchungsgrundHinzufügen.Belletra_UseCustomFlatDesign = False
-        Me.btnBuchungsgrundHinzufügen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnBuchungsgrundHinzufügen.BelletraClickOnEnter = False
-        Me.btnBuchungsgrundHinzufügen.BelletraImageKey = Nothing
+        Me.btnBuchungsgrundHinzufügen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnBuchungsgrundHinzufügen.EvrovanClickOnEnter = False
+        Me.btnBuchungsgrundHinzufügen.EvrovanImageKey = Nothing
         '
         'ArtikelDetailsLagerBuchungen
         '
@@ -441,8 +441,8 @@ Partial Class ArtikelDetailsLagerBuchungen
         Me.Margin = New System.Windows.Forms.Padding(6, 8, 6, 8)
         Me.Name = "ArtikelDetailsLagerBuchungen"
         Me.Text = "ArtikelDetailsBestellungen"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.GroupBox1.ResumeLayout(False)
         CType(Me.bNavLagerBuchungen, System.ComponentModel.ISupportInitialize).EndInit()
         Me.bNavLagerBuchungen.ResumeLayout(False)
@@ -455,20 +455,20 @@ Partial Class ArtikelDetailsLagerBuchungen
 
     End Sub
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents btnPrev As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnNext As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
     Friend WithEvents btnEnabledStatus As System.Windows.Forms.Button
-    Friend WithEvents bNavLagerBuchungen As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents bNavLagerBuchungen As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents grdLagerBuchungen As Belletra.Basis.Controls.BelletraDataGridView
+    Friend WithEvents grdLagerBuchungen As Quatero.Controls.EvrovanDataGridView
     Friend WithEvents bsLagerBuchungen As System.Windows.Forms.BindingSource
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents cmd_Bestand_auf_0 As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents cmd_Buchen As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents txt_Bemerkung As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txt_BuchungsMenge As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents cmd_Bestand_auf_0 As Quatero.Controls.EvrovanButton
+    Friend WithEvents cmd_Buchen As Quatero.Controls.EvrovanButton
+    Friend WithEvents txt_Bemerkung As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txt_BuchungsMenge As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents cmbKorekturgrund As System.Windows.Forms.ComboBox
@@ -480,5 +480,5 @@ Partial Class ArtikelDetailsLagerBuchungen
     Friend WithEvents Menge As DataGridViewTextBoxColumn
     Friend WithEvents Bemerkung As DataGridViewTextBoxColumn
     Friend WithEvents Mitarbeiter As DataGridViewTextBoxColumn
-    Friend WithEvents btnBuchungsgrundHinzufügen As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnBuchungsgrundHinzufügen As Quatero.Controls.EvrovanButton
 End Class

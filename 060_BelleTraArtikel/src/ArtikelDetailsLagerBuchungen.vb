@@ -1,13 +1,13 @@
 Imports System.Windows.Forms
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Datentypen.UtilString
-Imports Belletra.Basis
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Datentypen.UtilString
+Imports Quatero.Basis
 Imports BelleTra.Artikel.Allgemein
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.Datentypen
 
 Public Class ArtikelDetailsLagerBuchungen
-    Inherits BelletraForm
+    Inherits EvrovanForm
     Implements IArtikelDetailForm
 
     Private m_Artikel As Artikel
@@ -48,7 +48,7 @@ Public Class ArtikelDetailsLagerBuchungen
 
 
         Catch ex As Exception
-            BelletraMsgBox.Show("Fehler beim Laden der Buchungsgründe: " & ex.Message, BelletraMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Fehler beim Laden der Buchungsgründe: " & ex.Message, EvrovanMsgBoxStyle.ButtonOKOnly)
         End Try
 
     End Sub
@@ -69,7 +69,7 @@ Public Class ArtikelDetailsLagerBuchungen
             ' A failed insert is reported, but the list is still reloaded and the success notice
             ' below still shows.
             If check = False Then
-                BelletraMsgBox.Show("Eintrag konnte nicht angelegt werden. Wahrscheinlich schon vorhanden?", BelletraMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("Eintrag konnte nicht angelegt werden. Wahrscheinlich schon vorhanden?", EvrovanMsgBoxStyle.ButtonOKOnly)
             End If
 
             ' Neu laden & auswählen
@@ -78,7 +78,7 @@ Public Class ArtikelDetailsLagerBuchungen
             clsPushNotification.showPushInfo("Buchungsgrund hinzugefügt", 2)
 
         Catch ex As Exception
-            BelletraMsgBox.Show("Fehler beim Hinzufügen: " & ex.Message, BelletraMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Fehler beim Hinzufügen: " & ex.Message, EvrovanMsgBoxStyle.ButtonOKOnly)
         End Try
 
     End Sub
@@ -89,18 +89,18 @@ Public Class ArtikelDetailsLagerBuchungen
 
         InitializeComponent()
 
-        BelletraFormAutoBackColorEnabled = False
-        BelletraFormControlsEnabledSetzen = True
+        EvrovanFormAutoBackColorEnabled = False
+        EvrovanFormControlsEnabledSetzen = True
 
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(grdLagerBuchungen)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(grdLagerBuchungen)
 
-        BelletraFormMouseDownEnabled = True
-        BelletraFormMouseDownOption.MouseDownEvent = AddressOf Form_MouseDown
+        EvrovanFormMouseDownEnabled = True
+        EvrovanFormMouseDownOption.MouseDownEvent = AddressOf Form_MouseDown
 
         BackColor = Color.Transparent
 
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
         LoadcmbLieferant()
         m_Artikel = nArtikel
         m_MainForm = nMainForm
@@ -134,8 +134,8 @@ Public Class ArtikelDetailsLagerBuchungen
 
                 grdLagerBuchungen.ReadOnly = True
 
-                grdLagerBuchungen.BelletraDGVSaveOption = BelletraDataGridViewSaveOption.SpaltenSortierungMitSpeichern Or BelletraDataGridViewSaveOption.ControlOptions
-                grdLagerBuchungen.BelletraDGVRegistryKey = "ArtikelDetailsLagerBuchungen"
+                grdLagerBuchungen.EvrovanDGVSaveOption = EvrovanDataGridViewSaveOption.SpaltenSortierungMitSpeichern Or EvrovanDataGridViewSaveOption.ControlOptions
+                grdLagerBuchungen.EvrovanDGVRegistryKey = "ArtikelDetailsLagerBuchungen"
 
                 grdLagerBuchungen.LoadOptions()
 
@@ -225,7 +225,7 @@ Public Class ArtikelDetailsLagerBuchungen
         ' Without this global setting an empty employee is accepted.
         If GlobalVar.Artikel_WarEingang_NurMitMAKürzel Then
             If UtilString.IsStringLeer(cmbMitarbeiter.Text) Then
-                BelletraMsgBox.Show("Mitarbeiter wurde nicht angegeben", BelletraMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("Mitarbeiter wurde nicht angegeben", EvrovanMsgBoxStyle.ButtonOKOnly)
                 check = False
             End If
         End If
@@ -290,7 +290,7 @@ Public Class ArtikelDetailsLagerBuchungen
 
         Dim vOK As Boolean = False
         If Not m_Artikel Is Nothing AndAlso m_Artikel.ArtikelIdent > 0 Then
-            If BelletraMsgBox.Show("Soll der Bestand dieses Artikels auf 0 gesetzt werden?", BelletraMsgBoxStyle.YesNo, "Bestand auf 0 setzen", "Aktion abbrechen", "Bestand auf 0") = BelletraMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Soll der Bestand dieses Artikels auf 0 gesetzt werden?", EvrovanMsgBoxStyle.ButtonYesNo, "Bestand auf 0 setzen", "Aktion abbrechen", "Bestand auf 0") = EvrovanMsgBoxResult.EvrovanYes Then
                 ' Reloaded first so the zero booking works from a freshly loaded Bestand.
                 m_Artikel.Reload()
                 ' A stock already at zero books nothing and shows no notice. The header is still

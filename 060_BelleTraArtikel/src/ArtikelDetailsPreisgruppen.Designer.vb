@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelDetailsPreisgruppen
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -29,15 +29,15 @@ Partial Class ArtikelDetailsPreisgruppen
         Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle4 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle5 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
-        Me.btnPrev = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnNext = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnPrev = New Quatero.Controls.EvrovanButton()
+        Me.btnNext = New Quatero.Controls.EvrovanButton()
         Me.gbPreisgruppen = New System.Windows.Forms.GroupBox()
-        Me.bNavPreisgruppen = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavPreisgruppen = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.BindingNavigatorDeleteItem = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.cmd_AddEntry = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.grdPreisgruppen = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.BindingNavigatorDeleteItem = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.cmd_AddEntry = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.grdPreisgruppen = New Quatero.Controls.EvrovanDataGridView()
         Me.Artikelident = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.VK_Gruppe1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.VK_Gruppe2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -75,9 +75,9 @@ Partial Class ArtikelDetailsPreisgruppen
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'btnNext
         '
@@ -100,9 +100,9 @@ Partial Class ArtikelDetailsPreisgruppen
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'gbPreisgruppen
         '
@@ -161,7 +161,7 @@ Partial Class ArtikelDetailsPreisgruppen
         Me.BindingNavigatorDeleteItem.Name = "BindingNavigatorDeleteItem"
         Me.BindingNavigatorDeleteItem.Size = New System.Drawing.Size(23, 22)
         Me.BindingNavigatorDeleteItem.Text = "BelletraSmallToolStripButton1"
-        Me.BindingNavigatorDeleteItem.BelletraImageKey = "Minus"
+        Me.BindingNavigatorDeleteItem.EvrovanImageKey = "Minus"
         '
         'cmd_AddEntry
         '
@@ -171,7 +171,7 @@ Partial Class ArtikelDetailsPreisgruppen
         Me.cmd_AddEntry.Name = "cmd_AddEntry"
         Me.cmd_AddEntry.Size = New System.Drawing.Size(23, 22)
         Me.cmd_AddEntry.Text = "BelletraSmallToolStripButton1"
-        Me.cmd_AddEntry.BelletraImageKey = "Plus"
+        Me.cmd_AddEntry.EvrovanImageKey = "Plus"
         '
         'grdPreisgruppen
         '
@@ -192,12 +192,12 @@ Partial Class ArtikelDetailsPreisgruppen
         Me.grdPreisgruppen.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdPreisgruppen.Size = New System.Drawing.Size(863, 330)
         Me.grdPreisgruppen.TabIndex = 52
-        Me.grdPreisgruppen.BelletraDGVColsNotInvisible = Nothing
-        Me.grdPreisgruppen.BelletraDGVEditColumns = Nothing
-        Me.grdPreisgruppen.BelletraDGVRegistryKey = "ArtikelDetailsPreisgruppen_grdPreisgruppen"
-        Me.grdPreisgruppen.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.All
-        Me.grdPreisgruppen.BelletraDGVShowColumnsMenue = False
-        Me.grdPreisgruppen.BelletraEnableSystemContextMenu = False
+        Me.grdPreisgruppen.EvrovanDGVColsNotInvisible = Nothing
+        Me.grdPreisgruppen.EvrovanDGVEditColumns = Nothing
+        Me.grdPreisgruppen.EvrovanDGVRegistryKey = "ArtikelDetailsPreisgruppen_grdPreisgruppen"
+        Me.grdPreisgruppen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
+        Me.grdPreisgruppen.EvrovanDGVShowColumnsMenue = False
+        Me.grdPreisgruppen.EvrovanEnableSystemContextMenu = False
         '
         'Artikelident
         '
@@ -278,8 +278,8 @@ Partial Class ArtikelDetailsPreisgruppen
         Me.Controls.Add(Me.btnPrev)
         Me.Name = "ArtikelDetailsPreisgruppen"
         Me.Text = "ArtikelDetailsPreisgruppen"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.gbPreisgruppen.ResumeLayout(False)
         CType(Me.bNavPreisgruppen, System.ComponentModel.ISupportInitialize).EndInit()
         Me.bNavPreisgruppen.ResumeLayout(False)
@@ -289,18 +289,18 @@ Partial Class ArtikelDetailsPreisgruppen
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents btnPrev As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnNext As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
     Friend WithEvents gbPreisgruppen As GroupBox
-    Friend WithEvents grdPreisgruppen As Belletra.Basis.Controls.BelletraDataGridView
-    Friend WithEvents bNavPreisgruppen As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents grdPreisgruppen As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bNavPreisgruppen As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As ToolStripSeparator
     Friend WithEvents bsPreisgruppen As BindingSource
     Friend WithEvents ToolTip1 As ToolTip
     Friend WithEvents btnEnabledStatus As Button
-    Friend WithEvents BindingNavigatorDeleteItem As Belletra.Basis.Controls.BelletraSmallToolStripButton
-    Friend WithEvents cmd_AddEntry As Belletra.Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents BindingNavigatorDeleteItem As Quatero.Controls.EvrovanSmallToolStripButton
+    Friend WithEvents cmd_AddEntry As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents Artikelident As DataGridViewTextBoxColumn
     Friend WithEvents VK_Gruppe1 As DataGridViewTextBoxColumn
     Friend WithEvents VK_Gruppe2 As DataGridViewTextBoxColumn

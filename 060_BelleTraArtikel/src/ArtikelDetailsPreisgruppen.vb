@@ -1,12 +1,12 @@
 Imports Belletra
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Forms
 Imports BelleTra.Artikel.Allgemein
 Imports BelleTra.Artikel.Reservierung
 Imports BelleTra.Artikel.Daten
 
 Public Class ArtikelDetailsPreisgruppen
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
     Implements IArtikelDetailForm
 
 
@@ -18,23 +18,23 @@ Public Class ArtikelDetailsPreisgruppen
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
 
         'Hintergrundfarbe nie Setzen, da Sonst falsch
-        Me.BelletraFormAutoBackColorEnabled = False
+        Me.EvrovanFormAutoBackColorEnabled = False
 
         'Alle Controls außer Liste standartmäßig auf Disabled Setzen
-        Me.BelletraFormControlsEnabledSetzen = True
+        Me.EvrovanFormControlsEnabledSetzen = True
 
         'Traffic Lights nicht mit Disablen
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
         ' Previous and next stay usable so the user can move between articles in view mode.
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
 
-        Me.BelletraFormMouseDownEnabled = True
+        Me.EvrovanFormMouseDownEnabled = True
 
         'Kein Backcolor
         Me.BackColor = Color.Transparent
 
         'ESC-Button wegklicken
-        Me.BelletraFormTabWithEnterExcludeControls.Add(btnNext)
+        Me.EvrovanFormTabWithEnterExcludeControls.Add(btnNext)
 
 
         Me.m_Artikel = nArtikel
@@ -242,11 +242,11 @@ Public Class ArtikelDetailsPreisgruppen
 
     Private Sub Löschen()
 
-        Dim msgRe As BelletraMsgBoxResult = BelletraMsgBox.Show("Aktuellen Datensatz wirklich löschen?",
-                                                              BelletraMsgBoxStyle.YesNo + BelletraMsgBoxStyle.DefaultButton2,
+        Dim msgRe As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Aktuellen Datensatz wirklich löschen?",
+                                                              EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.DefaultButtonNo,
                                                               "Löschen", "Nicht löschen", "ArtikelDetailsPreisgrupen", "Löschen", "Frage")
 
-        If msgRe = BelletraMsgBoxResult.Yes Then
+        If msgRe = EvrovanMsgBoxResult.EvrovanYes Then
 
             ' Removing the last row makes adding possible again.
             Me.bsPreisgruppen.RemoveCurrent()

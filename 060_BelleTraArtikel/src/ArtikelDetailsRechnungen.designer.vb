@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelDetailsRechnungen
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -24,26 +24,26 @@ Partial Class ArtikelDetailsRechnungen
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ArtikelDetailsRechnungen))
-        Dim BelletraDataGridViewDefaultColumn1 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
-        Dim BelletraDataGridViewDefaultColumn2 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
-        Dim BelletraDataGridViewDefaultColumn3 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
-        Dim BelletraDataGridViewDefaultColumn4 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
-        Dim BelletraDataGridViewDefaultColumn5 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
-        Dim BelletraDataGridViewDefaultColumn6 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn
-        Me.btnPrev = New Belletra.Basis.Controls.BelletraButton
-        Me.btnNext = New Belletra.Basis.Controls.BelletraButton
+        Dim BelletraDataGridViewDefaultColumn1 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
+        Dim BelletraDataGridViewDefaultColumn2 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
+        Dim BelletraDataGridViewDefaultColumn3 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
+        Dim BelletraDataGridViewDefaultColumn4 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
+        Dim BelletraDataGridViewDefaultColumn5 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
+        Dim BelletraDataGridViewDefaultColumn6 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn
+        Me.btnPrev = New Quatero.Controls.EvrovanButton
+        Me.btnNext = New Quatero.Controls.EvrovanButton
         Me.grp_Rechnungen = New System.Windows.Forms.GroupBox
-        Me.SummenRechnung = New Belletra.Controls.DataGridViewFooter
-        Me.grdRechnungen = New Belletra.Basis.Controls.BelletraDataGridView
+        Me.SummenRechnung = New Quatero.Controls.DataGridViewFooter
+        Me.grdRechnungen = New Quatero.Controls.EvrovanDataGridView
         Me.grpOptionen = New System.Windows.Forms.GroupBox
         Me.chkNurRechnungen = New System.Windows.Forms.CheckBox
         Me.chkMitRemissioen = New System.Windows.Forms.CheckBox
-        Me.bNavRechnungen = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavRechnungen = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator
-        Me.cmd_OpenRechnung = New Belletra.Basis.Controls.BelletraSmallToolStripButton
-        Me.cmd_Vorschau = New Belletra.Basis.Controls.BelletraSmallToolStripButton
-        Me.cmd_Drucken = New Belletra.Basis.Controls.BelletraSmallToolStripButton
+        Me.cmd_OpenRechnung = New Quatero.Controls.EvrovanSmallToolStripButton
+        Me.cmd_Vorschau = New Quatero.Controls.EvrovanSmallToolStripButton
+        Me.cmd_Drucken = New Quatero.Controls.EvrovanSmallToolStripButton
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.bsRechnungen = New System.Windows.Forms.BindingSource(Me.components)
         Me.lbl_Selektierte_Summe = New System.Windows.Forms.ToolStripLabel
@@ -77,9 +77,9 @@ Partial Class ArtikelDetailsRechnungen
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Small
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'btnNext
         '
@@ -102,9 +102,9 @@ Partial Class ArtikelDetailsRechnungen
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Small
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'grp_Rechnungen
         '
@@ -156,7 +156,7 @@ Partial Class ArtikelDetailsRechnungen
         Me.grdRechnungen.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdRechnungen.Size = New System.Drawing.Size(813, 409)
         Me.grdRechnungen.TabIndex = 55
-        Me.grdRechnungen.BelletraDGVColsNotInvisible = Nothing
+        Me.grdRechnungen.EvrovanDGVColsNotInvisible = Nothing
         BelletraDataGridViewDefaultColumn1.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn1.Name = "colLinkID"
         BelletraDataGridViewDefaultColumn1.Visible = False
@@ -175,16 +175,16 @@ Partial Class ArtikelDetailsRechnungen
         BelletraDataGridViewDefaultColumn6.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn6.Name = "colButtonAuswahlFolder"
         BelletraDataGridViewDefaultColumn6.Width = 28
-        Me.grdRechnungen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
-        Me.grdRechnungen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
-        Me.grdRechnungen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
-        Me.grdRechnungen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
-        Me.grdRechnungen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
-        Me.grdRechnungen.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
-        Me.grdRechnungen.BelletraDGVEditColumns = Nothing
-        Me.grdRechnungen.BelletraDGVRegistryKey = "ArtikelDetailsRechnungen_grdRechnungen_1"
-        Me.grdRechnungen.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.BreitePosition
-        Me.grdRechnungen.BelletraEnableSystemContextMenu = False
+        Me.grdRechnungen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
+        Me.grdRechnungen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
+        Me.grdRechnungen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
+        Me.grdRechnungen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
+        Me.grdRechnungen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
+        Me.grdRechnungen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
+        Me.grdRechnungen.EvrovanDGVEditColumns = Nothing
+        Me.grdRechnungen.EvrovanDGVRegistryKey = "ArtikelDetailsRechnungen_grdRechnungen_1"
+        Me.grdRechnungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.BreitePosition
+        Me.grdRechnungen.EvrovanEnableSystemContextMenu = False
         '
         'grpOptionen
         '
@@ -263,7 +263,7 @@ Partial Class ArtikelDetailsRechnungen
         Me.cmd_OpenRechnung.Name = "cmd_OpenRechnung"
         Me.cmd_OpenRechnung.Size = New System.Drawing.Size(131, 30)
         Me.cmd_OpenRechnung.Text = "Rechnung anzeigen"
-        Me.cmd_OpenRechnung.BelletraImageKey = "Bearbeiten"
+        Me.cmd_OpenRechnung.EvrovanImageKey = "Bearbeiten"
         '
         'cmd_Vorschau
         '
@@ -272,7 +272,7 @@ Partial Class ArtikelDetailsRechnungen
         Me.cmd_Vorschau.Name = "cmd_Vorschau"
         Me.cmd_Vorschau.Size = New System.Drawing.Size(75, 30)
         Me.cmd_Vorschau.Text = "Vorschau"
-        Me.cmd_Vorschau.BelletraImageKey = "Vorschau"
+        Me.cmd_Vorschau.EvrovanImageKey = "Vorschau"
         '
         'cmd_Drucken
         '
@@ -281,7 +281,7 @@ Partial Class ArtikelDetailsRechnungen
         Me.cmd_Drucken.Name = "cmd_Drucken"
         Me.cmd_Drucken.Size = New System.Drawing.Size(127, 30)
         Me.cmd_Drucken.Text = "Rechnung drucken"
-        Me.cmd_Drucken.BelletraImageKey = "Drucken"
+        Me.cmd_Drucken.EvrovanImageKey = "Drucken"
         '
         'lbl_Selektierte_Summe
         '
@@ -307,8 +307,8 @@ Partial Class ArtikelDetailsRechnungen
         Me.Controls.Add(Me.btnNext)
         Me.Name = "ArtikelDetailsRechnungen"
         Me.Text = "ArtikelDeatailsVerarb"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = -15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = -15
         Me.grp_Rechnungen.ResumeLayout(False)
         CType(Me.grdRechnungen, System.ComponentModel.ISupportInitialize).EndInit()
         Me.grpOptionen.ResumeLayout(False)
@@ -320,22 +320,22 @@ Partial Class ArtikelDetailsRechnungen
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents btnPrev As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnNext As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
     Friend WithEvents grp_Rechnungen As System.Windows.Forms.GroupBox
-    Friend WithEvents grdRechnungen As Belletra.Basis.Controls.BelletraDataGridView
-    Friend WithEvents bNavRechnungen As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents grdRechnungen As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bNavRechnungen As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents bsRechnungen As System.Windows.Forms.BindingSource
-    Friend WithEvents cmd_Drucken As Belletra.Basis.Controls.BelletraSmallToolStripButton
-    Friend WithEvents cmd_OpenRechnung As Belletra.Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents cmd_Drucken As Quatero.Controls.EvrovanSmallToolStripButton
+    Friend WithEvents cmd_OpenRechnung As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents grpOptionen As System.Windows.Forms.GroupBox
     Friend WithEvents chkMitRemissioen As System.Windows.Forms.CheckBox
     Friend WithEvents chkNurRechnungen As System.Windows.Forms.CheckBox
-    Friend WithEvents SummenRechnung As Belletra.Controls.DataGridViewFooter
-    Friend WithEvents cmd_Vorschau As Belletra.Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents SummenRechnung As Quatero.Controls.DataGridViewFooter
+    Friend WithEvents cmd_Vorschau As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents lbl_Selektierte_Summe As System.Windows.Forms.ToolStripLabel
     Friend WithEvents lbl_Selektierte As System.Windows.Forms.ToolStripLabel
 End Class

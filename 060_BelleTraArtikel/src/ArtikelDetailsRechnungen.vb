@@ -1,9 +1,9 @@
-Imports BelleTra.Basis.Datenbank
+Imports Quatero.Basis.Datenbank
 Imports lorreZo.FakturaPrintingService
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 Public Class ArtikelDetailsRechnungen
-    Inherits Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
     Implements IArtikelDetailForm
 
     Dim m_Artikel As Artikel
@@ -14,15 +14,15 @@ Public Class ArtikelDetailsRechnungen
 
         ' Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()
-        Me.BelletraFormAutoBackColorEnabled = False
-        Me.BelletraFormControlsEnabledSetzen = True
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnNext)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnPrev)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.chkMitRemissioen)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.chkNurRechnungen)
-        Me.BelletraFormMouseDownEnabled = True
+        Me.EvrovanFormAutoBackColorEnabled = False
+        Me.EvrovanFormControlsEnabledSetzen = True
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnNext)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnPrev)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.chkMitRemissioen)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.chkNurRechnungen)
+        Me.EvrovanFormMouseDownEnabled = True
         Me.BackColor = Color.Transparent
-        Me.BelletraFormTabWithEnterExcludeControls.Add(Me.btnNext)
+        Me.EvrovanFormTabWithEnterExcludeControls.Add(Me.btnNext)
         m_Artikel = nArtikel
         m_MainForm = nMainForm
 
@@ -212,12 +212,12 @@ Public Class ArtikelDetailsRechnungen
     End Sub
 
 
-    Private _SqlRe As Basis.Datenbank.SqlConnectResult
-    Property SqlRe() As Basis.Datenbank.SqlConnectResult Implements BelleTra.Artikel.IArtikelDetailForm.SqlRe
+    Private _SqlRe As Quatero.Basis.Datenbank.SqlConnectResult
+    Property SqlRe() As Quatero.Basis.Datenbank.SqlConnectResult Implements BelleTra.Artikel.IArtikelDetailForm.SqlRe
         Get
             Return _SqlRe
         End Get
-        Set(ByVal value As Basis.Datenbank.SqlConnectResult)
+        Set(ByVal value As Quatero.Basis.Datenbank.SqlConnectResult)
             _SqlRe = value
         End Set
     End Property
@@ -240,10 +240,10 @@ Public Class ArtikelDetailsRechnungen
 
             ' SelectedRows(0) throws when no row is selected, and the catch turns that into the
             ' message. Errors from printing itself get the same message.
-            RechnungDrucken(Basis.Datentypen.UtilString.NZ(grdRechnungen.SelectedRows(0).Cells(grdRechnungen.Columns("Vorgang").Index).Value))
+            RechnungDrucken(Quatero.Basis.Datentypen.UtilString.NZ(grdRechnungen.SelectedRows(0).Cells(grdRechnungen.Columns("Vorgang").Index).Value))
 
         Catch ex As Exception
-            Belletra.Basis.Forms.BelletraMsgBox.Show("Kein Vorgang ausgewählt, Rechnung kann nicht geöffnet werden")
+            Quatero.Basis.Forms.EvrovanMsgBox.Show("Kein Vorgang ausgewählt, Rechnung kann nicht geöffnet werden")
         End Try
 
     End Sub
@@ -252,10 +252,10 @@ Public Class ArtikelDetailsRechnungen
 
         Try
 
-            RechnungDrucken(Basis.Datentypen.UtilString.NZ(grdRechnungen.SelectedRows(0).Cells(grdRechnungen.Columns("Vorgang").Index).Value), True)
+            RechnungDrucken(Quatero.Basis.Datentypen.UtilString.NZ(grdRechnungen.SelectedRows(0).Cells(grdRechnungen.Columns("Vorgang").Index).Value), True)
 
         Catch ex As Exception
-            Belletra.Basis.Forms.BelletraMsgBox.Show("Kein Vorgang ausgewählt, Rechnung kann nicht geöffnet werden")
+            Quatero.Basis.Forms.EvrovanMsgBox.Show("Kein Vorgang ausgewählt, Rechnung kann nicht geöffnet werden")
         End Try
 
     End Sub
@@ -267,10 +267,10 @@ Public Class ArtikelDetailsRechnungen
     Private Sub popUp_Oeffnen_Click()
 
         Try
-            RechnungÖffnen(Basis.Datentypen.UtilString.NZ(grdRechnungen.SelectedRows(0).Cells(grdRechnungen.Columns("Vorgang").Index).Value))
+            RechnungÖffnen(Quatero.Basis.Datentypen.UtilString.NZ(grdRechnungen.SelectedRows(0).Cells(grdRechnungen.Columns("Vorgang").Index).Value))
 
         Catch ex As Exception
-            Belletra.Basis.Forms.BelletraMsgBox.Show("Kein Vorgang ausgewählt, Rechnung kann nicht geöffnet werden")
+            Quatero.Basis.Forms.EvrovanMsgBox.Show("Kein Vorgang ausgewählt, Rechnung kann nicht geöffnet werden")
         End Try
 
     End Sub
@@ -284,7 +284,7 @@ Public Class ArtikelDetailsRechnungen
             Me.Enabled = False
 
             Dim myInteropStart As New Belletra.Faktura.Access.InteropStart
-            myInteropStart.init(Basis.Registry.RegistryStr.RegistryFirma)
+            myInteropStart.init(Quatero.Basis.Registry.RegistryStr.RegistryFirma)
 
             myInteropStart.OpenFakturaProgramFromForms(VorgangNr)
 
@@ -297,17 +297,17 @@ Public Class ArtikelDetailsRechnungen
                 If Allgemein.ArtikelConnect.isAccessAktiv() Then
 
                     Try
-                        Belletra.Basis.App.AccessApplication.Run("ActivateAccess")
-                        Belletra.Basis.App.AccessApplication.Run("KleinteileBearbeiten", VorgangNr)
+                        Quatero.Basis.App.AccessApplication.Run("ActivateAccess")
+                        Quatero.Basis.App.AccessApplication.Run("KleinteileBearbeiten", VorgangNr)
                     Catch ex As Exception
-                        Belletra.Basis.Forms.BelletraMsgBox.Show("Fehler beim Öffnen der Rechnung.")
+                        Quatero.Basis.Forms.EvrovanMsgBox.Show("Fehler beim Öffnen der Rechnung.")
                     End Try
                 Else
-                    Dim wpfAufruf As New Belletra.Basis.WPF.BelletraWpfAccessAufruf
+                    Dim wpfAufruf As New Quatero.Basis.WPF.EvrovanWpfAccessAufruf
                     wpfAufruf.RunFunctionWithArgs("KleinteileBearbeiten", VorgangNr)
                 End If
             Else
-                Belletra.Basis.Forms.BelletraMsgBox.Show("Kein Vorgang ausgewählt, Rechnung kann nicht geöffnet werden.")
+                Quatero.Basis.Forms.EvrovanMsgBox.Show("Kein Vorgang ausgewählt, Rechnung kann nicht geöffnet werden.")
             End If
         End If
 
@@ -349,7 +349,7 @@ Public Class ArtikelDetailsRechnungen
     Private Sub grdRechnungen_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles grdRechnungen.CellContentDoubleClick
         ' RowIndex is -1 on the header row, which has no document.
         If e.RowIndex >= 0 Then
-            RechnungÖffnen(Belletra.Basis.Datentypen.UtilString.NZ(grdRechnungen.Rows(e.RowIndex).Cells(grdRechnungen.Columns("Vorgang").Index).Value))
+            RechnungÖffnen(Quatero.Basis.Datentypen.UtilString.NZ(grdRechnungen.Rows(e.RowIndex).Cells(grdRechnungen.Columns("Vorgang").Index).Value))
         End If
     End Sub
 
@@ -359,7 +359,7 @@ Public Class ArtikelDetailsRechnungen
         If e.Button = System.Windows.Forms.MouseButtons.Right And e.RowIndex >= 0 Then
             Me.grdRechnungen.SelectRow(e.RowIndex)
 
-            Dim neMenu As Basis.Forms.PopUp = New Basis.Forms.PopUp(grdRechnungen)
+            Dim neMenu As Quatero.Basis.Forms.PopUp = New Quatero.Basis.Forms.PopUp(grdRechnungen)
 
             Try
                 Basis.clsUtils.addPopUpStandardItems(neMenu, grdRechnungen.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString)

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelDetailsReservieren
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -31,32 +31,32 @@ Partial Class ArtikelDetailsReservieren
         Me.labelFehlerm = New System.Windows.Forms.Label()
         Me.labelAbholfach = New System.Windows.Forms.Label()
         Me.btnDetails = New System.Windows.Forms.Button()
-        Me.txtImAbholf = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtFehlermeldung = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtOffen = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtImAbholf = New Quatero.Controls.EvrovanTextBox()
+        Me.txtFehlermeldung = New Quatero.Controls.EvrovanTextBox()
+        Me.txtOffen = New Quatero.Controls.EvrovanTextBox()
         Me.labelOffen = New System.Windows.Forms.Label()
         Me.gbBenachrichtigungEinm = New System.Windows.Forms.GroupBox()
         Me.cbBeiWareingangAnrufen = New System.Windows.Forms.CheckBox()
-        Me.txtEMailEinmalig = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtEMailEinmalig = New Quatero.Controls.EvrovanTextBox()
         Me.labelEMailEinmal = New System.Windows.Forms.Label()
         Me.cbWareneingangEinmalig = New System.Windows.Forms.CheckBox()
         Me.cbFehlermeldungEinmalig = New System.Windows.Forms.CheckBox()
-        Me.cmbEinmaligB2 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbEinmaligB2 = New Quatero.Controls.EvrovanComboBox()
         Me.cbBestelleingangEinmalig = New System.Windows.Forms.CheckBox()
         Me.labelEinmal3 = New System.Windows.Forms.Label()
         Me.labelEinmal1 = New System.Windows.Forms.Label()
         Me.gbReservDat = New System.Windows.Forms.GroupBox()
         Me.labelVerarbhinweis = New System.Windows.Forms.Label()
-        Me.BelletraComboBox2 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.BelletraComboBox2 = New Quatero.Controls.EvrovanComboBox()
         Me.labelIhrZ = New System.Windows.Forms.Label()
         Me.labelUnserZ = New System.Windows.Forms.Label()
-        Me.cmbBermerkung = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.txtIhrZ = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtUnserZ = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.cmbBermerkung = New Quatero.Controls.EvrovanComboBox()
+        Me.txtIhrZ = New Quatero.Controls.EvrovanTextBox()
+        Me.txtUnserZ = New Quatero.Controls.EvrovanTextBox()
         Me.labelBemerkung = New System.Windows.Forms.Label()
-        Me.cmbAbholscheinAusg = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbAbholscheinAusg = New Quatero.Controls.EvrovanComboBox()
         Me.labelAbholschAusg = New System.Windows.Forms.Label()
-        Me.BelletraTextBox1 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.BelletraTextBox1 = New Quatero.Controls.EvrovanTextBox()
         Me.labelMenge = New System.Windows.Forms.Label()
         Me.gbKundendaten = New System.Windows.Forms.GroupBox()
         Me.btnKndSuchen = New System.Windows.Forms.Button()
@@ -71,26 +71,26 @@ Partial Class ArtikelDetailsReservieren
         Me.cbWareneingang = New System.Windows.Forms.CheckBox()
         Me.cbFehlermeldung = New System.Windows.Forms.CheckBox()
         Me.cbBestelleingang = New System.Windows.Forms.CheckBox()
-        Me.BelletraComboBox1 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.BelletraComboBox1 = New Quatero.Controls.EvrovanComboBox()
         Me.labelT3 = New System.Windows.Forms.Label()
         Me.labeT2 = New System.Windows.Forms.Label()
-        Me.txtMobil = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtEMail = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtTel = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtFax = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtPlz = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtOrt = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtStrasse = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtName2 = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtName1 = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtSuchname = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtMobil = New Quatero.Controls.EvrovanTextBox()
+        Me.txtEMail = New Quatero.Controls.EvrovanTextBox()
+        Me.txtTel = New Quatero.Controls.EvrovanTextBox()
+        Me.txtFax = New Quatero.Controls.EvrovanTextBox()
+        Me.txtPlz = New Quatero.Controls.EvrovanTextBox()
+        Me.txtOrt = New Quatero.Controls.EvrovanTextBox()
+        Me.txtStrasse = New Quatero.Controls.EvrovanTextBox()
+        Me.txtName2 = New Quatero.Controls.EvrovanTextBox()
+        Me.txtName1 = New Quatero.Controls.EvrovanTextBox()
+        Me.txtSuchname = New Quatero.Controls.EvrovanTextBox()
         Me.btnKundeSuchen = New System.Windows.Forms.Button()
         Me.labelAnrede = New System.Windows.Forms.Label()
-        Me.cmbErscheinungsweise = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbErscheinungsweise = New Quatero.Controls.EvrovanComboBox()
         Me.labelKundenNrAnz = New System.Windows.Forms.Label()
         Me.labelKundennr = New System.Windows.Forms.Label()
-        Me.btnPrev = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnNext = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnPrev = New Quatero.Controls.EvrovanButton()
+        Me.btnNext = New Quatero.Controls.EvrovanButton()
         Me.gbReservieren.SuspendLayout()
         Me.gbAbschliessen.SuspendLayout()
         Me.cbInfos.SuspendLayout()
@@ -248,16 +248,16 @@ Partial Class ArtikelDetailsReservieren
         Me.txtImAbholf.Name = "txtImAbholf"
         Me.txtImAbholf.Size = New System.Drawing.Size(74, 20)
         Me.txtImAbholf.TabIndex = 35
-        Me.txtImAbholf.BelletraDataBoundProzentBox = False
-        Me.txtImAbholf.BelletraFormatEnabled = False
-        Me.txtImAbholf.BelletraFormatString = "#,##0.00"
-        Me.txtImAbholf.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Z2
-        Me.txtImAbholf.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtImAbholf.BelletraOnFocusTextSelected = False
-        Me.txtImAbholf.BelletraProzentAusgabeAktivieren = False
-        Me.txtImAbholf.BelletraProzentText = "0,00000"
-        Me.txtImAbholf.BelletraSetDefaultValue = True
-        Me.txtImAbholf.BelletraWinContextMenuEnabled = False
+        Me.txtImAbholf.EvrovanDataBoundProzentBox = False
+        Me.txtImAbholf.EvrovanFormatEnabled = False
+        Me.txtImAbholf.EvrovanFormatString = "#,##0.00"
+        Me.txtImAbholf.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtImAbholf.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtImAbholf.EvrovanOnFocusTextSelected = False
+        Me.txtImAbholf.EvrovanProzentAusgabeAktivieren = False
+        Me.txtImAbholf.EvrovanProzentText = "0,00000"
+        Me.txtImAbholf.EvrovanSetDefaultValue = True
+        Me.txtImAbholf.EvrovanWinContextMenuEnabled = False
         '
         'txtFehlermeldung
         '
@@ -265,16 +265,16 @@ Partial Class ArtikelDetailsReservieren
         Me.txtFehlermeldung.Name = "txtFehlermeldung"
         Me.txtFehlermeldung.Size = New System.Drawing.Size(74, 20)
         Me.txtFehlermeldung.TabIndex = 34
-        Me.txtFehlermeldung.BelletraDataBoundProzentBox = False
-        Me.txtFehlermeldung.BelletraFormatEnabled = False
-        Me.txtFehlermeldung.BelletraFormatString = "#,##0.00"
-        Me.txtFehlermeldung.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Z2
-        Me.txtFehlermeldung.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtFehlermeldung.BelletraOnFocusTextSelected = False
-        Me.txtFehlermeldung.BelletraProzentAusgabeAktivieren = False
-        Me.txtFehlermeldung.BelletraProzentText = "0,00000"
-        Me.txtFehlermeldung.BelletraSetDefaultValue = True
-        Me.txtFehlermeldung.BelletraWinContextMenuEnabled = False
+        Me.txtFehlermeldung.EvrovanDataBoundProzentBox = False
+        Me.txtFehlermeldung.EvrovanFormatEnabled = False
+        Me.txtFehlermeldung.EvrovanFormatString = "#,##0.00"
+        Me.txtFehlermeldung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtFehlermeldung.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtFehlermeldung.EvrovanOnFocusTextSelected = False
+        Me.txtFehlermeldung.EvrovanProzentAusgabeAktivieren = False
+        Me.txtFehlermeldung.EvrovanProzentText = "0,00000"
+        Me.txtFehlermeldung.EvrovanSetDefaultValue = True
+        Me.txtFehlermeldung.EvrovanWinContextMenuEnabled = False
         '
         'txtOffen
         '
@@ -282,16 +282,16 @@ Partial Class ArtikelDetailsReservieren
         Me.txtOffen.Name = "txtOffen"
         Me.txtOffen.Size = New System.Drawing.Size(74, 20)
         Me.txtOffen.TabIndex = 33
-        Me.txtOffen.BelletraDataBoundProzentBox = False
-        Me.txtOffen.BelletraFormatEnabled = False
-        Me.txtOffen.BelletraFormatString = "#,##0.00"
-        Me.txtOffen.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Z2
-        Me.txtOffen.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtOffen.BelletraOnFocusTextSelected = False
-        Me.txtOffen.BelletraProzentAusgabeAktivieren = False
-        Me.txtOffen.BelletraProzentText = "0,00000"
-        Me.txtOffen.BelletraSetDefaultValue = True
-        Me.txtOffen.BelletraWinContextMenuEnabled = False
+        Me.txtOffen.EvrovanDataBoundProzentBox = False
+        Me.txtOffen.EvrovanFormatEnabled = False
+        Me.txtOffen.EvrovanFormatString = "#,##0.00"
+        Me.txtOffen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtOffen.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtOffen.EvrovanOnFocusTextSelected = False
+        Me.txtOffen.EvrovanProzentAusgabeAktivieren = False
+        Me.txtOffen.EvrovanProzentText = "0,00000"
+        Me.txtOffen.EvrovanSetDefaultValue = True
+        Me.txtOffen.EvrovanWinContextMenuEnabled = False
         '
         'labelOffen
         '
@@ -337,16 +337,16 @@ Partial Class ArtikelDetailsReservieren
         Me.txtEMailEinmalig.Name = "txtEMailEinmalig"
         Me.txtEMailEinmalig.Size = New System.Drawing.Size(108, 20)
         Me.txtEMailEinmalig.TabIndex = 33
-        Me.txtEMailEinmalig.BelletraDataBoundProzentBox = False
-        Me.txtEMailEinmalig.BelletraFormatEnabled = False
-        Me.txtEMailEinmalig.BelletraFormatString = "#,##0.00"
-        Me.txtEMailEinmalig.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Z2
-        Me.txtEMailEinmalig.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtEMailEinmalig.BelletraOnFocusTextSelected = False
-        Me.txtEMailEinmalig.BelletraProzentAusgabeAktivieren = False
-        Me.txtEMailEinmalig.BelletraProzentText = "0,00000"
-        Me.txtEMailEinmalig.BelletraSetDefaultValue = True
-        Me.txtEMailEinmalig.BelletraWinContextMenuEnabled = False
+        Me.txtEMailEinmalig.EvrovanDataBoundProzentBox = False
+        Me.txtEMailEinmalig.EvrovanFormatEnabled = False
+        Me.txtEMailEinmalig.EvrovanFormatString = "#,##0.00"
+        Me.txtEMailEinmalig.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtEMailEinmalig.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtEMailEinmalig.EvrovanOnFocusTextSelected = False
+        Me.txtEMailEinmalig.EvrovanProzentAusgabeAktivieren = False
+        Me.txtEMailEinmalig.EvrovanProzentText = "0,00000"
+        Me.txtEMailEinmalig.EvrovanSetDefaultValue = True
+        Me.txtEMailEinmalig.EvrovanWinContextMenuEnabled = False
         '
         'labelEMailEinmal
         '
@@ -491,16 +491,16 @@ Partial Class ArtikelDetailsReservieren
         Me.txtIhrZ.Name = "txtIhrZ"
         Me.txtIhrZ.Size = New System.Drawing.Size(97, 20)
         Me.txtIhrZ.TabIndex = 38
-        Me.txtIhrZ.BelletraDataBoundProzentBox = False
-        Me.txtIhrZ.BelletraFormatEnabled = False
-        Me.txtIhrZ.BelletraFormatString = "#,##0.00"
-        Me.txtIhrZ.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Z2
-        Me.txtIhrZ.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtIhrZ.BelletraOnFocusTextSelected = False
-        Me.txtIhrZ.BelletraProzentAusgabeAktivieren = False
-        Me.txtIhrZ.BelletraProzentText = "0,00000"
-        Me.txtIhrZ.BelletraSetDefaultValue = True
-        Me.txtIhrZ.BelletraWinContextMenuEnabled = False
+        Me.txtIhrZ.EvrovanDataBoundProzentBox = False
+        Me.txtIhrZ.EvrovanFormatEnabled = False
+        Me.txtIhrZ.EvrovanFormatString = "#,##0.00"
+        Me.txtIhrZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtIhrZ.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtIhrZ.EvrovanOnFocusTextSelected = False
+        Me.txtIhrZ.EvrovanProzentAusgabeAktivieren = False
+        Me.txtIhrZ.EvrovanProzentText = "0,00000"
+        Me.txtIhrZ.EvrovanSetDefaultValue = True
+        Me.txtIhrZ.EvrovanWinContextMenuEnabled = False
         '
         'txtUnserZ
         '
@@ -508,16 +508,16 @@ Partial Class ArtikelDetailsReservieren
         Me.txtUnserZ.Name = "txtUnserZ"
         Me.txtUnserZ.Size = New System.Drawing.Size(97, 20)
         Me.txtUnserZ.TabIndex = 37
-        Me.txtUnserZ.BelletraDataBoundProzentBox = False
-        Me.txtUnserZ.BelletraFormatEnabled = False
-        Me.txtUnserZ.BelletraFormatString = "#,##0.00"
-        Me.txtUnserZ.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Z2
-        Me.txtUnserZ.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtUnserZ.BelletraOnFocusTextSelected = False
-        Me.txtUnserZ.BelletraProzentAusgabeAktivieren = False
-        Me.txtUnserZ.BelletraProzentText = "0,00000"
-        Me.txtUnserZ.BelletraSetDefaultValue = True
-        Me.txtUnserZ.BelletraWinContextMenuEnabled = False
+        Me.txtUnserZ.EvrovanDataBoundProzentBox = False
+        Me.txtUnserZ.EvrovanFormatEnabled = False
+        Me.txtUnserZ.EvrovanFormatString = "#,##0.00"
+        Me.txtUnserZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtUnserZ.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtUnserZ.EvrovanOnFocusTextSelected = False
+        Me.txtUnserZ.EvrovanProzentAusgabeAktivieren = False
+        Me.txtUnserZ.EvrovanProzentText = "0,00000"
+        Me.txtUnserZ.EvrovanSetDefaultValue = True
+        Me.txtUnserZ.EvrovanWinContextMenuEnabled = False
         '
         'labelBemerkung
         '
@@ -554,16 +554,16 @@ Partial Class ArtikelDetailsReservieren
         Me.BelletraTextBox1.Name = "BelletraTextBox1"
         Me.BelletraTextBox1.Size = New System.Drawing.Size(97, 20)
         Me.BelletraTextBox1.TabIndex = 33
-        Me.BelletraTextBox1.BelletraDataBoundProzentBox = False
-        Me.BelletraTextBox1.BelletraFormatEnabled = False
-        Me.BelletraTextBox1.BelletraFormatString = "#,##0.00"
-        Me.BelletraTextBox1.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Z2
-        Me.BelletraTextBox1.BelletraOnFocusCursorOnTextEnd = False
-        Me.BelletraTextBox1.BelletraOnFocusTextSelected = False
-        Me.BelletraTextBox1.BelletraProzentAusgabeAktivieren = False
-        Me.BelletraTextBox1.BelletraProzentText = "0,00000"
-        Me.BelletraTextBox1.BelletraSetDefaultValue = True
-        Me.BelletraTextBox1.BelletraWinContextMenuEnabled = False
+        Me.BelletraTextBox1.EvrovanDataBoundProzentBox = False
+        Me.BelletraTextBox1.EvrovanFormatEnabled = False
+        Me.BelletraTextBox1.EvrovanFormatString = "#,##0.00"
+        Me.BelletraTextBox1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.BelletraTextBox1.EvrovanOnFocusCursorOnTextEnd = False
+        Me.BelletraTextBox1.EvrovanOnFocusTextSelected = False
+        Me.BelletraTextBox1.EvrovanProzentAusgabeAktivieren = False
+        Me.BelletraTextBox1.EvrovanProzentText = "0,00000"
+        Me.BelletraTextBox1.EvrovanSetDefaultValue = True
+        Me.BelletraTextBox1.EvrovanWinContextMenuEnabled = False
         '
         'labelMenge
         '
@@ -764,16 +764,16 @@ Partial Class ArtikelDetailsReservieren
         Me.txtMobil.Name = "txtMobil"
         Me.txtMobil.Size = New System.Drawing.Size(133, 20)
         Me.txtMobil.TabIndex = 24
-        Me.txtMobil.BelletraDataBoundProzentBox = False
-        Me.txtMobil.BelletraFormatEnabled = False
-        Me.txtMobil.BelletraFormatString = "#,##0.00"
-        Me.txtMobil.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Z2
-        Me.txtMobil.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtMobil.BelletraOnFocusTextSelected = False
-        Me.txtMobil.BelletraProzentAusgabeAktivieren = False
-        Me.txtMobil.BelletraProzentText = "0,00000"
-        Me.txtMobil.BelletraSetDefaultValue = True
-        Me.txtMobil.BelletraWinContextMenuEnabled = False
+        Me.txtMobil.EvrovanDataBoundProzentBox = False
+        Me.txtMobil.EvrovanFormatEnabled = False
+        Me.txtMobil.EvrovanFormatString = "#,##0.00"
+        Me.txtMobil.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtMobil.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtMobil.EvrovanOnFocusTextSelected = False
+        Me.txtMobil.EvrovanProzentAusgabeAktivieren = False
+        Me.txtMobil.EvrovanProzentText = "0,00000"
+        Me.txtMobil.EvrovanSetDefaultValue = True
+        Me.txtMobil.EvrovanWinContextMenuEnabled = False
         '
         'txtEMail
         '
@@ -781,16 +781,16 @@ Partial Class ArtikelDetailsReservieren
         Me.txtEMail.Name = "txtEMail"
         Me.txtEMail.Size = New System.Drawing.Size(296, 20)
         Me.txtEMail.TabIndex = 23
-        Me.txtEMail.BelletraDataBoundProzentBox = False
-        Me.txtEMail.BelletraFormatEnabled = False
-        Me.txtEMail.BelletraFormatString = "#,##0.00"
-        Me.txtEMail.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Z2
-        Me.txtEMail.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtEMail.BelletraOnFocusTextSelected = False
-        Me.txtEMail.BelletraProzentAusgabeAktivieren = False
-        Me.txtEMail.BelletraProzentText = "0,00000"
-        Me.txtEMail.BelletraSetDefaultValue = True
-        Me.txtEMail.BelletraWinContextMenuEnabled = False
+        Me.txtEMail.EvrovanDataBoundProzentBox = False
+        Me.txtEMail.EvrovanFormatEnabled = False
+        Me.txtEMail.EvrovanFormatString = "#,##0.00"
+        Me.txtEMail.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtEMail.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtEMail.EvrovanOnFocusTextSelected = False
+        Me.txtEMail.EvrovanProzentAusgabeAktivieren = False
+        Me.txtEMail.EvrovanProzentText = "0,00000"
+        Me.txtEMail.EvrovanSetDefaultValue = True
+        Me.txtEMail.EvrovanWinContextMenuEnabled = False
         '
         'txtTel
         '
@@ -798,16 +798,16 @@ Partial Class ArtikelDetailsReservieren
         Me.txtTel.Name = "txtTel"
         Me.txtTel.Size = New System.Drawing.Size(133, 20)
         Me.txtTel.TabIndex = 22
-        Me.txtTel.BelletraDataBoundProzentBox = False
-        Me.txtTel.BelletraFormatEnabled = False
-        Me.txtTel.BelletraFormatString = "#,##0.00"
-        Me.txtTel.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Z2
-        Me.txtTel.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtTel.BelletraOnFocusTextSelected = False
-        Me.txtTel.BelletraProzentAusgabeAktivieren = False
-        Me.txtTel.BelletraProzentText = "0,00000"
-        Me.txtTel.BelletraSetDefaultValue = True
-        Me.txtTel.BelletraWinContextMenuEnabled = False
+        Me.txtTel.EvrovanDataBoundProzentBox = False
+        Me.txtTel.EvrovanFormatEnabled = False
+        Me.txtTel.EvrovanFormatString = "#,##0.00"
+        Me.txtTel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtTel.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtTel.EvrovanOnFocusTextSelected = False
+        Me.txtTel.EvrovanProzentAusgabeAktivieren = False
+        Me.txtTel.EvrovanProzentText = "0,00000"
+        Me.txtTel.EvrovanSetDefaultValue = True
+        Me.txtTel.EvrovanWinContextMenuEnabled = False
         '
         'txtFax
         '
@@ -815,16 +815,16 @@ Partial Class ArtikelDetailsReservieren
         Me.txtFax.Name = "txtFax"
         Me.txtFax.Size = New System.Drawing.Size(133, 20)
         Me.txtFax.TabIndex = 21
-        Me.txtFax.BelletraDataBoundProzentBox = False
-        Me.txtFax.BelletraFormatEnabled = False
-        Me.txtFax.BelletraFormatString = "#,##0.00"
-        Me.txtFax.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Z2
-        Me.txtFax.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtFax.BelletraOnFocusTextSelected = False
-        Me.txtFax.BelletraProzentAusgabeAktivieren = False
-        Me.txtFax.BelletraProzentText = "0,00000"
-        Me.txtFax.BelletraSetDefaultValue = True
-        Me.txtFax.BelletraWinContextMenuEnabled = False
+        Me.txtFax.EvrovanDataBoundProzentBox = False
+        Me.txtFax.EvrovanFormatEnabled = False
+        Me.txtFax.EvrovanFormatString = "#,##0.00"
+        Me.txtFax.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtFax.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtFax.EvrovanOnFocusTextSelected = False
+        Me.txtFax.EvrovanProzentAusgabeAktivieren = False
+        Me.txtFax.EvrovanProzentText = "0,00000"
+        Me.txtFax.EvrovanSetDefaultValue = True
+        Me.txtFax.EvrovanWinContextMenuEnabled = False
         '
         'txtPlz
         '
@@ -832,16 +832,16 @@ Partial Class ArtikelDetailsReservieren
         Me.txtPlz.Name = "txtPlz"
         Me.txtPlz.Size = New System.Drawing.Size(74, 20)
         Me.txtPlz.TabIndex = 20
-        Me.txtPlz.BelletraDataBoundProzentBox = False
-        Me.txtPlz.BelletraFormatEnabled = False
-        Me.txtPlz.BelletraFormatString = "#,##0.00"
-        Me.txtPlz.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Z2
-        Me.txtPlz.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtPlz.BelletraOnFocusTextSelected = False
-        Me.txtPlz.BelletraProzentAusgabeAktivieren = False
-        Me.txtPlz.BelletraProzentText = "0,00000"
-        Me.txtPlz.BelletraSetDefaultValue = True
-        Me.txtPlz.BelletraWinContextMenuEnabled = False
+        Me.txtPlz.EvrovanDataBoundProzentBox = False
+        Me.txtPlz.EvrovanFormatEnabled = False
+        Me.txtPlz.EvrovanFormatString = "#,##0.00"
+        Me.txtPlz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtPlz.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtPlz.EvrovanOnFocusTextSelected = False
+        Me.txtPlz.EvrovanProzentAusgabeAktivieren = False
+        Me.txtPlz.EvrovanProzentText = "0,00000"
+        Me.txtPlz.EvrovanSetDefaultValue = True
+        Me.txtPlz.EvrovanWinContextMenuEnabled = False
         '
         'txtOrt
         '
@@ -849,16 +849,16 @@ Partial Class ArtikelDetailsReservieren
         Me.txtOrt.Name = "txtOrt"
         Me.txtOrt.Size = New System.Drawing.Size(190, 20)
         Me.txtOrt.TabIndex = 19
-        Me.txtOrt.BelletraDataBoundProzentBox = False
-        Me.txtOrt.BelletraFormatEnabled = False
-        Me.txtOrt.BelletraFormatString = "#,##0.00"
-        Me.txtOrt.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Z2
-        Me.txtOrt.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtOrt.BelletraOnFocusTextSelected = False
-        Me.txtOrt.BelletraProzentAusgabeAktivieren = False
-        Me.txtOrt.BelletraProzentText = "0,00000"
-        Me.txtOrt.BelletraSetDefaultValue = True
-        Me.txtOrt.BelletraWinContextMenuEnabled = False
+        Me.txtOrt.EvrovanDataBoundProzentBox = False
+        Me.txtOrt.EvrovanFormatEnabled = False
+        Me.txtOrt.EvrovanFormatString = "#,##0.00"
+        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtOrt.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtOrt.EvrovanOnFocusTextSelected = False
+        Me.txtOrt.EvrovanProzentAusgabeAktivieren = False
+        Me.txtOrt.EvrovanProzentText = "0,00000"
+        Me.txtOrt.EvrovanSetDefaultValue = True
+        Me.txtOrt.EvrovanWinContextMenuEnabled = False
         '
         'txtStrasse
         '
@@ -866,16 +866,16 @@ Partial Class ArtikelDetailsReservieren
         Me.txtStrasse.Name = "txtStrasse"
         Me.txtStrasse.Size = New System.Drawing.Size(270, 20)
         Me.txtStrasse.TabIndex = 18
-        Me.txtStrasse.BelletraDataBoundProzentBox = False
-        Me.txtStrasse.BelletraFormatEnabled = False
-        Me.txtStrasse.BelletraFormatString = "#,##0.00"
-        Me.txtStrasse.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Z2
-        Me.txtStrasse.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtStrasse.BelletraOnFocusTextSelected = False
-        Me.txtStrasse.BelletraProzentAusgabeAktivieren = False
-        Me.txtStrasse.BelletraProzentText = "0,00000"
-        Me.txtStrasse.BelletraSetDefaultValue = True
-        Me.txtStrasse.BelletraWinContextMenuEnabled = False
+        Me.txtStrasse.EvrovanDataBoundProzentBox = False
+        Me.txtStrasse.EvrovanFormatEnabled = False
+        Me.txtStrasse.EvrovanFormatString = "#,##0.00"
+        Me.txtStrasse.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtStrasse.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtStrasse.EvrovanOnFocusTextSelected = False
+        Me.txtStrasse.EvrovanProzentAusgabeAktivieren = False
+        Me.txtStrasse.EvrovanProzentText = "0,00000"
+        Me.txtStrasse.EvrovanSetDefaultValue = True
+        Me.txtStrasse.EvrovanWinContextMenuEnabled = False
         '
         'txtName2
         '
@@ -883,16 +883,16 @@ Partial Class ArtikelDetailsReservieren
         Me.txtName2.Name = "txtName2"
         Me.txtName2.Size = New System.Drawing.Size(270, 20)
         Me.txtName2.TabIndex = 17
-        Me.txtName2.BelletraDataBoundProzentBox = False
-        Me.txtName2.BelletraFormatEnabled = False
-        Me.txtName2.BelletraFormatString = "#,##0.00"
-        Me.txtName2.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Z2
-        Me.txtName2.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtName2.BelletraOnFocusTextSelected = False
-        Me.txtName2.BelletraProzentAusgabeAktivieren = False
-        Me.txtName2.BelletraProzentText = "0,00000"
-        Me.txtName2.BelletraSetDefaultValue = True
-        Me.txtName2.BelletraWinContextMenuEnabled = False
+        Me.txtName2.EvrovanDataBoundProzentBox = False
+        Me.txtName2.EvrovanFormatEnabled = False
+        Me.txtName2.EvrovanFormatString = "#,##0.00"
+        Me.txtName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtName2.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtName2.EvrovanOnFocusTextSelected = False
+        Me.txtName2.EvrovanProzentAusgabeAktivieren = False
+        Me.txtName2.EvrovanProzentText = "0,00000"
+        Me.txtName2.EvrovanSetDefaultValue = True
+        Me.txtName2.EvrovanWinContextMenuEnabled = False
         '
         'txtName1
         '
@@ -900,16 +900,16 @@ Partial Class ArtikelDetailsReservieren
         Me.txtName1.Name = "txtName1"
         Me.txtName1.Size = New System.Drawing.Size(270, 20)
         Me.txtName1.TabIndex = 16
-        Me.txtName1.BelletraDataBoundProzentBox = False
-        Me.txtName1.BelletraFormatEnabled = False
-        Me.txtName1.BelletraFormatString = "#,##0.00"
-        Me.txtName1.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Z2
-        Me.txtName1.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtName1.BelletraOnFocusTextSelected = False
-        Me.txtName1.BelletraProzentAusgabeAktivieren = False
-        Me.txtName1.BelletraProzentText = "0,00000"
-        Me.txtName1.BelletraSetDefaultValue = True
-        Me.txtName1.BelletraWinContextMenuEnabled = False
+        Me.txtName1.EvrovanDataBoundProzentBox = False
+        Me.txtName1.EvrovanFormatEnabled = False
+        Me.txtName1.EvrovanFormatString = "#,##0.00"
+        Me.txtName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtName1.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtName1.EvrovanOnFocusTextSelected = False
+        Me.txtName1.EvrovanProzentAusgabeAktivieren = False
+        Me.txtName1.EvrovanProzentText = "0,00000"
+        Me.txtName1.EvrovanSetDefaultValue = True
+        Me.txtName1.EvrovanWinContextMenuEnabled = False
         '
         'txtSuchname
         '
@@ -917,16 +917,16 @@ Partial Class ArtikelDetailsReservieren
         Me.txtSuchname.Name = "txtSuchname"
         Me.txtSuchname.Size = New System.Drawing.Size(270, 20)
         Me.txtSuchname.TabIndex = 12
-        Me.txtSuchname.BelletraDataBoundProzentBox = False
-        Me.txtSuchname.BelletraFormatEnabled = False
-        Me.txtSuchname.BelletraFormatString = "#,##0.00"
-        Me.txtSuchname.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Z2
-        Me.txtSuchname.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtSuchname.BelletraOnFocusTextSelected = False
-        Me.txtSuchname.BelletraProzentAusgabeAktivieren = False
-        Me.txtSuchname.BelletraProzentText = "0,00000"
-        Me.txtSuchname.BelletraSetDefaultValue = True
-        Me.txtSuchname.BelletraWinContextMenuEnabled = False
+        Me.txtSuchname.EvrovanDataBoundProzentBox = False
+        Me.txtSuchname.EvrovanFormatEnabled = False
+        Me.txtSuchname.EvrovanFormatString = "#,##0.00"
+        Me.txtSuchname.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtSuchname.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtSuchname.EvrovanOnFocusTextSelected = False
+        Me.txtSuchname.EvrovanProzentAusgabeAktivieren = False
+        Me.txtSuchname.EvrovanProzentText = "0,00000"
+        Me.txtSuchname.EvrovanSetDefaultValue = True
+        Me.txtSuchname.EvrovanWinContextMenuEnabled = False
         '
         'btnKundeSuchen
         '
@@ -996,9 +996,9 @@ Partial Class ArtikelDetailsReservieren
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.KompletteSpeicherung
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KompletteSpeicherung
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'btnNext
         '
@@ -1021,9 +1021,9 @@ Partial Class ArtikelDetailsReservieren
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.KompletteSpeicherung
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KompletteSpeicherung
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'ArtikelDetailsReservieren
         '
@@ -1033,9 +1033,9 @@ Partial Class ArtikelDetailsReservieren
         Me.Controls.Add(Me.btnNext)
         Me.Controls.Add(Me.btnPrev)
         Me.Name = "ArtikelDetailsReservieren"
-        Me.BelletraFormBackupLeft = -41
-        Me.BelletraFormBackupTop = 15
-        Me.BelletraFormTabWithEnterEnabled = True
+        Me.EvrovanFormBackupLeft = -41
+        Me.EvrovanFormBackupTop = 15
+        Me.EvrovanFormTabWithEnterEnabled = True
         Me.gbReservieren.ResumeLayout(False)
         Me.gbAbschliessen.ResumeLayout(False)
         Me.cbInfos.ResumeLayout(False)
@@ -1055,8 +1055,8 @@ Partial Class ArtikelDetailsReservieren
     Friend WithEvents gbReservieren As Global.System.Windows.Forms.GroupBox
     Friend WithEvents btnWeitereR As Global.System.Windows.Forms.Button
     Friend WithEvents btnZurueck As Global.System.Windows.Forms.Button
-    Friend WithEvents btnPrev As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnNext As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
     Friend WithEvents gbAbschliessen As Global.System.Windows.Forms.GroupBox
     Friend WithEvents btnOhneAusdr As Global.System.Windows.Forms.Button
     Friend WithEvents btnMitAusdr As Global.System.Windows.Forms.Button
@@ -1065,32 +1065,32 @@ Partial Class ArtikelDetailsReservieren
     Friend WithEvents labelFehlerm As Global.System.Windows.Forms.Label
     Friend WithEvents labelAbholfach As Global.System.Windows.Forms.Label
     Friend WithEvents btnDetails As Global.System.Windows.Forms.Button
-    Friend WithEvents txtImAbholf As Global.BelleTra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtFehlermeldung As Global.BelleTra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtOffen As Global.BelleTra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtImAbholf As Global.Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtFehlermeldung As Global.Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtOffen As Global.Quatero.Controls.EvrovanTextBox
     Friend WithEvents labelOffen As Global.System.Windows.Forms.Label
     Friend WithEvents gbBenachrichtigungEinm As Global.System.Windows.Forms.GroupBox
     Friend WithEvents cbBeiWareingangAnrufen As Global.System.Windows.Forms.CheckBox
-    Friend WithEvents txtEMailEinmalig As Global.BelleTra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtEMailEinmalig As Global.Quatero.Controls.EvrovanTextBox
     Friend WithEvents labelEMailEinmal As Global.System.Windows.Forms.Label
     Friend WithEvents cbWareneingangEinmalig As Global.System.Windows.Forms.CheckBox
     Friend WithEvents cbFehlermeldungEinmalig As Global.System.Windows.Forms.CheckBox
-    Friend WithEvents cmbEinmaligB2 As Global.BelleTra.Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbEinmaligB2 As Global.Quatero.Controls.EvrovanComboBox
     Friend WithEvents cbBestelleingangEinmalig As Global.System.Windows.Forms.CheckBox
     Friend WithEvents labelEinmal3 As Global.System.Windows.Forms.Label
     Friend WithEvents labelEinmal1 As Global.System.Windows.Forms.Label
     Friend WithEvents gbReservDat As Global.System.Windows.Forms.GroupBox
     Friend WithEvents labelVerarbhinweis As Global.System.Windows.Forms.Label
-    Friend WithEvents BelletraComboBox2 As Global.BelleTra.Basis.Controls.BelletraComboBox
+    Friend WithEvents BelletraComboBox2 As Global.Quatero.Controls.EvrovanComboBox
     Friend WithEvents labelIhrZ As Global.System.Windows.Forms.Label
     Friend WithEvents labelUnserZ As Global.System.Windows.Forms.Label
-    Friend WithEvents cmbBermerkung As Global.BelleTra.Basis.Controls.BelletraComboBox
-    Friend WithEvents txtIhrZ As Global.BelleTra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtUnserZ As Global.BelleTra.Basis.Controls.BelletraTextBox
+    Friend WithEvents cmbBermerkung As Global.Quatero.Controls.EvrovanComboBox
+    Friend WithEvents txtIhrZ As Global.Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtUnserZ As Global.Quatero.Controls.EvrovanTextBox
     Friend WithEvents labelBemerkung As Global.System.Windows.Forms.Label
-    Friend WithEvents cmbAbholscheinAusg As Global.BelleTra.Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbAbholscheinAusg As Global.Quatero.Controls.EvrovanComboBox
     Friend WithEvents labelAbholschAusg As Global.System.Windows.Forms.Label
-    Friend WithEvents BelletraTextBox1 As Global.BelleTra.Basis.Controls.BelletraTextBox
+    Friend WithEvents BelletraTextBox1 As Global.Quatero.Controls.EvrovanTextBox
     Friend WithEvents labelMenge As Global.System.Windows.Forms.Label
     Friend WithEvents gbKundendaten As Global.System.Windows.Forms.GroupBox
     Friend WithEvents btnKndSuchen As Global.System.Windows.Forms.Button
@@ -1105,22 +1105,22 @@ Partial Class ArtikelDetailsReservieren
     Friend WithEvents cbWareneingang As Global.System.Windows.Forms.CheckBox
     Friend WithEvents cbFehlermeldung As Global.System.Windows.Forms.CheckBox
     Friend WithEvents cbBestelleingang As Global.System.Windows.Forms.CheckBox
-    Friend WithEvents BelletraComboBox1 As Global.BelleTra.Basis.Controls.BelletraComboBox
+    Friend WithEvents BelletraComboBox1 As Global.Quatero.Controls.EvrovanComboBox
     Friend WithEvents labelT3 As Global.System.Windows.Forms.Label
     Friend WithEvents labeT2 As Global.System.Windows.Forms.Label
-    Friend WithEvents txtMobil As Global.BelleTra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtEMail As Global.BelleTra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtTel As Global.BelleTra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtFax As Global.BelleTra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtPlz As Global.BelleTra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtOrt As Global.BelleTra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtStrasse As Global.BelleTra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtName2 As Global.BelleTra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtName1 As Global.BelleTra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtSuchname As Global.BelleTra.Basis.Controls.BelletraTextBox
+    Friend WithEvents txtMobil As Global.Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtEMail As Global.Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtTel As Global.Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtFax As Global.Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtPlz As Global.Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtOrt As Global.Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtStrasse As Global.Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtName2 As Global.Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtName1 As Global.Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtSuchname As Global.Quatero.Controls.EvrovanTextBox
     Friend WithEvents btnKundeSuchen As Global.System.Windows.Forms.Button
     Friend WithEvents labelAnrede As Global.System.Windows.Forms.Label
-    Friend WithEvents cmbErscheinungsweise As Global.BelleTra.Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbErscheinungsweise As Global.Quatero.Controls.EvrovanComboBox
     Friend WithEvents labelKundenNrAnz As Global.System.Windows.Forms.Label
     Friend WithEvents labelKundennr As Global.System.Windows.Forms.Label
 End Class

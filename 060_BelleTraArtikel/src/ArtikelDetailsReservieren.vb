@@ -1,18 +1,18 @@
-Imports BelleTra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 
 ''' <summary>
 '''  Klasse für die eine Reservierung zu einem Artikel
 ''' </summary>
 Public Class ArtikelDetailsReservieren
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
     Implements IArtikelDetailForm
 
 
 #Region "Member"
     Private m_Artikel As Artikel
     Dim m_MainForm As ArtikelMain
-    Dim m_SqlReKopf As Belletra.Basis.Datenbank.SqlConnectResult
-    Dim m_SqlRePos As Belletra.Basis.Datenbank.SqlConnectResult
+    Dim m_SqlReKopf As Quatero.Basis.Datenbank.SqlConnectResult
+    Dim m_SqlRePos As Quatero.Basis.Datenbank.SqlConnectResult
     Dim m_VorgangNummer As String
 #End Region
 
@@ -22,8 +22,8 @@ Public Class ArtikelDetailsReservieren
         ' Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()
         ' These buttons are added to ControlsDoNotEnabledSetzen.
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
         m_Artikel = nArtikel
         m_MainForm = nMainForm
@@ -51,7 +51,7 @@ Public Class ArtikelDetailsReservieren
     ''' red when only MengeBestellt has one, orange when assigned is less than ordered (e.g. 2 of
     ''' 5), otherwise transparent. Both empty falls through to transparent.
     ''' </summary>
-    Public Shared Sub PositionenZeilenFarbeSetzen(ByRef grd As Belletra.Basis.Controls.BelletraDataGridView, ByRef e As System.Windows.Forms.DataGridViewCellPaintingEventArgs)
+    Public Shared Sub PositionenZeilenFarbeSetzen(ByRef grd As Quatero.Controls.EvrovanDataGridView, ByRef e As System.Windows.Forms.DataGridViewCellPaintingEventArgs)
         Try
             ' RowIndex is -1 for header cells, so headers keep their default style.
             If e.RowIndex >= 0 AndAlso grd IsNot Nothing AndAlso grd.ColumnCount > 0 AndAlso grd.RowCount > 0 Then
@@ -139,7 +139,7 @@ Public Class ArtikelDetailsReservieren
     End Sub
 
 
-    Public Property SqlRe As Belletra.Basis.Datenbank.SqlConnectResult
+    Public Property SqlRe As Quatero.Basis.Datenbank.SqlConnectResult
 
 #End Region
 End Class

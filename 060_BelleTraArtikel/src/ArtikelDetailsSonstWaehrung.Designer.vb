@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelDetailsSonstWaehrung
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -24,25 +24,25 @@ Partial Class ArtikelDetailsSonstWaehrung
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ArtikelDetailsSonstWaehrung))
-        Dim BelletraDataGridViewDefaultColumn6 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn7 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn8 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn9 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn10 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn11 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn6 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn7 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn8 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn9 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn10 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn11 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
         Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
-        Me.btnPrev = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnNext = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnPrev = New Quatero.Controls.EvrovanButton()
+        Me.btnNext = New Quatero.Controls.EvrovanButton()
         Me.gbSonstWaehrg = New System.Windows.Forms.GroupBox()
         Me.btnEnabledStatus = New System.Windows.Forms.Button()
-        Me.grdWährung = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.grdWährung = New Quatero.Controls.EvrovanDataGridView()
         Me.Preis = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.WKZ = New System.Windows.Forms.DataGridViewComboBoxColumn()
         Me.Blockieren = New System.Windows.Forms.DataGridViewCheckBoxColumn()
-        Me.bNavWaehrung = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavWaehrung = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.BindingNavigatorDeleteItem = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
+        Me.BindingNavigatorDeleteItem = New Quatero.Controls.EvrovanSmallToolStripButton()
         Me.bsWaehrung = New System.Windows.Forms.BindingSource(Me.components)
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.gbSonstWaehrg.SuspendLayout()
@@ -73,9 +73,9 @@ Partial Class ArtikelDetailsSonstWaehrung
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'btnNext
         '
@@ -98,9 +98,9 @@ Partial Class ArtikelDetailsSonstWaehrung
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'gbSonstWaehrg
         '
@@ -150,7 +150,7 @@ Partial Class ArtikelDetailsSonstWaehrung
         Me.grdWährung.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdWährung.Size = New System.Drawing.Size(573, 400)
         Me.grdWährung.TabIndex = 53
-        Me.grdWährung.BelletraDGVColsNotInvisible = Nothing
+        Me.grdWährung.EvrovanDGVColsNotInvisible = Nothing
         BelletraDataGridViewDefaultColumn6.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn6.Name = "colLinkID"
         BelletraDataGridViewDefaultColumn6.Visible = False
@@ -169,17 +169,17 @@ Partial Class ArtikelDetailsSonstWaehrung
         BelletraDataGridViewDefaultColumn11.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn11.Name = "colButtonAuswahlFolder"
         BelletraDataGridViewDefaultColumn11.Width = 28
-        Me.grdWährung.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
-        Me.grdWährung.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn7)
-        Me.grdWährung.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn8)
-        Me.grdWährung.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn9)
-        Me.grdWährung.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn10)
-        Me.grdWährung.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn11)
-        Me.grdWährung.BelletraDGVEditColumns = Nothing
-        Me.grdWährung.BelletraDGVRegistryKey = "ArtikelDetailsSonstWaehrung_grdWaehrung"
-        Me.grdWährung.BelletraDGVSaveOption = CType(0, Belletra.Basis.Controls.BelletraDataGridViewSaveOption)
-        Me.grdWährung.BelletraDGVShowColumnsMenue = False
-        Me.grdWährung.BelletraEnableSystemContextMenu = False
+        Me.grdWährung.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
+        Me.grdWährung.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn7)
+        Me.grdWährung.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn8)
+        Me.grdWährung.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn9)
+        Me.grdWährung.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn10)
+        Me.grdWährung.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn11)
+        Me.grdWährung.EvrovanDGVEditColumns = Nothing
+        Me.grdWährung.EvrovanDGVRegistryKey = "ArtikelDetailsSonstWaehrung_grdWaehrung"
+        Me.grdWährung.EvrovanDGVSaveOption = CType(0, Quatero.Controls.EvrovanDataGridViewSaveOption)
+        Me.grdWährung.EvrovanDGVShowColumnsMenue = False
+        Me.grdWährung.EvrovanEnableSystemContextMenu = False
         '
         'Preis
         '
@@ -258,7 +258,7 @@ Partial Class ArtikelDetailsSonstWaehrung
         Me.BindingNavigatorDeleteItem.Name = "BindingNavigatorDeleteItem"
         Me.BindingNavigatorDeleteItem.Size = New System.Drawing.Size(23, 22)
         Me.BindingNavigatorDeleteItem.Text = "BelletraSmallToolStripButton1"
-        Me.BindingNavigatorDeleteItem.BelletraImageKey = "Minus"
+        Me.BindingNavigatorDeleteItem.EvrovanImageKey = "Minus"
         '
         'ToolTip1
         '
@@ -273,8 +273,8 @@ Partial Class ArtikelDetailsSonstWaehrung
         Me.Controls.Add(Me.btnPrev)
         Me.Name = "ArtikelDetailsSonstWaehrung"
         Me.Text = "ArtikelDetailsSonstWaehrung"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.gbSonstWaehrg.ResumeLayout(False)
         CType(Me.grdWährung, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.bNavWaehrung, System.ComponentModel.ISupportInitialize).EndInit()
@@ -284,17 +284,17 @@ Partial Class ArtikelDetailsSonstWaehrung
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents btnPrev As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnNext As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
     Friend WithEvents gbSonstWaehrg As System.Windows.Forms.GroupBox
-    Friend WithEvents grdWährung As Belletra.Basis.Controls.BelletraDataGridView
-    Friend WithEvents bNavWaehrung As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents grdWährung As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bNavWaehrung As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents bsWaehrung As System.Windows.Forms.BindingSource
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents btnEnabledStatus As System.Windows.Forms.Button
-    Friend WithEvents BindingNavigatorDeleteItem As Belletra.Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents BindingNavigatorDeleteItem As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents Preis As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents WKZ As System.Windows.Forms.DataGridViewComboBoxColumn
     Friend WithEvents Blockieren As System.Windows.Forms.DataGridViewCheckBoxColumn

@@ -1,8 +1,8 @@
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.Datenbank
 Imports Belletra.Artikel.Allgemein
 Public Class ArtikelDetailsSonstWaehrung
-    Inherits BelletraForm
+    Inherits EvrovanForm
     Implements IArtikelDetailForm
 
     Private m_Artikel As Artikel
@@ -16,16 +16,16 @@ Public Class ArtikelDetailsSonstWaehrung
 
         ' Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()
-        BelletraFormAutoBackColorEnabled = False
+        EvrovanFormAutoBackColorEnabled = False
 
-        BelletraFormControlsEnabledSetzen = True
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnNext)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnPrev)
+        EvrovanFormControlsEnabledSetzen = True
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnNext)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnPrev)
 
-        BelletraFormMouseDownEnabled = True
+        EvrovanFormMouseDownEnabled = True
         Me.BackColor = Color.Transparent
 
-        BelletraFormTabWithEnterExcludeControls.Add(Me.btnNext)
+        EvrovanFormTabWithEnterExcludeControls.Add(Me.btnNext)
 
         m_Artikel = nArtikel
         m_MainForm = nMainForm
@@ -164,15 +164,15 @@ Public Class ArtikelDetailsSonstWaehrung
     End Sub
 
     Private Sub Löschen()
-        Dim Tmp As BelletraMsgBoxResult
-        Tmp = BelletraMsgBox.Show("Aktuellen Datensatz wirklich löschen?",
-                                 BelletraMsgBoxStyle.Question _
-                                 Or BelletraMsgBoxStyle.YesNo _
-                                 Or BelletraMsgBoxStyle.DefaultButton2 _
-                                 Or BelletraMsgBoxStyle.ButtonText,
+        Dim Tmp As EvrovanMsgBoxResult
+        Tmp = EvrovanMsgBox.Show("Aktuellen Datensatz wirklich löschen?",
+                                 EvrovanMsgBoxStyle.PictureInformation _
+                                 Or EvrovanMsgBoxStyle.ButtonYesNo _
+                                 Or EvrovanMsgBoxStyle.DefaultButtonNo _
+                                 Or EvrovanMsgBoxStyle.ButtonText,
                                  "Löschen", "Nicht löschen", "ArtikelDetailsSonstWaehrung", "Löschen", "Frage")
         ' Only Yes removes the row. "Nicht löschen" is the default button.
-        If Tmp = BelletraMsgBoxResult.Yes Then
+        If Tmp = EvrovanMsgBoxResult.EvrovanYes Then
             bsWaehrung.RemoveCurrent()
             setDeleteItemsEnabled()
         End If

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelDetailsStaffelrabatt
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -30,15 +30,15 @@ Partial Class ArtikelDetailsStaffelrabatt
         Dim DataGridViewCellStyle14 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle15 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle16 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
-        Me.btnPrev = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnNext = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnPrev = New Quatero.Controls.EvrovanButton()
+        Me.btnNext = New Quatero.Controls.EvrovanButton()
         Me.gbStaffelrabatte = New System.Windows.Forms.GroupBox()
-        Me.bNavRabattstaffel = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavRabattstaffel = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.BindingNavigatorDeleteItem = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.cmd_AddEntry = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.grdRabattStaffel = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.BindingNavigatorDeleteItem = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.cmd_AddEntry = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.grdRabattStaffel = New Quatero.Controls.EvrovanDataGridView()
         Me.Artikelident = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.AbMenge = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Rabatt = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -74,9 +74,9 @@ Partial Class ArtikelDetailsStaffelrabatt
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'btnNext
         '
@@ -99,9 +99,9 @@ Partial Class ArtikelDetailsStaffelrabatt
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Normal
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'gbStaffelrabatte
         '
@@ -160,7 +160,7 @@ Partial Class ArtikelDetailsStaffelrabatt
         Me.BindingNavigatorDeleteItem.Name = "BindingNavigatorDeleteItem"
         Me.BindingNavigatorDeleteItem.Size = New System.Drawing.Size(23, 22)
         Me.BindingNavigatorDeleteItem.Text = "BelletraSmallToolStripButton1"
-        Me.BindingNavigatorDeleteItem.BelletraImageKey = "Minus"
+        Me.BindingNavigatorDeleteItem.EvrovanImageKey = "Minus"
         '
         'cmd_AddEntry
         '
@@ -170,7 +170,7 @@ Partial Class ArtikelDetailsStaffelrabatt
         Me.cmd_AddEntry.Name = "cmd_AddEntry"
         Me.cmd_AddEntry.Size = New System.Drawing.Size(23, 22)
         Me.cmd_AddEntry.Text = "BelletraSmallToolStripButton1"
-        Me.cmd_AddEntry.BelletraImageKey = "Plus"
+        Me.cmd_AddEntry.EvrovanImageKey = "Plus"
         '
         'grdRabattStaffel
         '
@@ -215,12 +215,12 @@ Partial Class ArtikelDetailsStaffelrabatt
         Me.grdRabattStaffel.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdRabattStaffel.Size = New System.Drawing.Size(863, 330)
         Me.grdRabattStaffel.TabIndex = 52
-        Me.grdRabattStaffel.BelletraDGVColsNotInvisible = Nothing
-        Me.grdRabattStaffel.BelletraDGVEditColumns = Nothing
-        Me.grdRabattStaffel.BelletraDGVRegistryKey = "ArtikelDetailsPreisgruppen_grdStaffelrabatte"
-        Me.grdRabattStaffel.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.None
-        Me.grdRabattStaffel.BelletraDGVShowColumnsMenue = False
-        Me.grdRabattStaffel.BelletraEnableSystemContextMenu = False
+        Me.grdRabattStaffel.EvrovanDGVColsNotInvisible = Nothing
+        Me.grdRabattStaffel.EvrovanDGVEditColumns = Nothing
+        Me.grdRabattStaffel.EvrovanDGVRegistryKey = "ArtikelDetailsPreisgruppen_grdStaffelrabatte"
+        Me.grdRabattStaffel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
+        Me.grdRabattStaffel.EvrovanDGVShowColumnsMenue = False
+        Me.grdRabattStaffel.EvrovanEnableSystemContextMenu = False
         '
         'Artikelident
         '
@@ -284,8 +284,8 @@ Partial Class ArtikelDetailsStaffelrabatt
         Me.Controls.Add(Me.btnPrev)
         Me.Name = "ArtikelDetailsStaffelrabatt"
         Me.Text = "ArtikelDetailsStaffelrabatt"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.gbStaffelrabatte.ResumeLayout(False)
         CType(Me.bNavRabattstaffel, System.ComponentModel.ISupportInitialize).EndInit()
         Me.bNavRabattstaffel.ResumeLayout(False)
@@ -295,18 +295,18 @@ Partial Class ArtikelDetailsStaffelrabatt
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents btnPrev As Belletra.Basis.Controls.BelletraButton
-    Friend WithEvents btnNext As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
     Friend WithEvents gbStaffelrabatte As System.Windows.Forms.GroupBox
-    Friend WithEvents grdRabattStaffel As Belletra.Basis.Controls.BelletraDataGridView
-    Friend WithEvents bNavRabattstaffel As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents grdRabattStaffel As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bNavRabattstaffel As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents bsRabattstaffel As System.Windows.Forms.BindingSource
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents btnEnabledStatus As System.Windows.Forms.Button
-    Friend WithEvents BindingNavigatorDeleteItem As Belletra.Basis.Controls.BelletraSmallToolStripButton
-    Friend WithEvents cmd_AddEntry As Belletra.Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents BindingNavigatorDeleteItem As Quatero.Controls.EvrovanSmallToolStripButton
+    Friend WithEvents cmd_AddEntry As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents Artikelident As DataGridViewTextBoxColumn
     Friend WithEvents AbMenge As DataGridViewTextBoxColumn
     Friend WithEvents Rabatt As DataGridViewTextBoxColumn

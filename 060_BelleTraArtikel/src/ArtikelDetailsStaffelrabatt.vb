@@ -1,24 +1,24 @@
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Forms
 Imports BelleTra.Artikel.Allgemein
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Controls
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Controls
 
 Public Class ArtikelDetailsStaffelrabatt
-    Inherits BelletraForm
+    Inherits EvrovanForm
     Implements IArtikelDetailForm
     Private m_Artikel As Artikel
     Private m_MainForm As ArtikelMain
     Private m_SqlRe As SqlConnectResult
     Public Sub New(nArtikel As Artikel, nMainForm As ArtikelMain)
         Me.InitializeComponent()
-        Me.BelletraFormAutoBackColorEnabled = False
-        Me.BelletraFormControlsEnabledSetzen = True
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnNext)
-        Me.BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnPrev)
+        Me.EvrovanFormAutoBackColorEnabled = False
+        Me.EvrovanFormControlsEnabledSetzen = True
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnNext)
+        Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(Me.btnPrev)
 
-        Me.BelletraFormMouseDownEnabled = True
+        Me.EvrovanFormMouseDownEnabled = True
         Me.BackColor = Color.Transparent
-        BelletraFormTabWithEnterExcludeControls.Add(Me.btnNext)
+        EvrovanFormTabWithEnterExcludeControls.Add(Me.btnNext)
 
         m_Artikel = nArtikel
         m_MainForm = nMainForm
@@ -147,11 +147,11 @@ Public Class ArtikelDetailsStaffelrabatt
         Löschen()
     End Sub
     Private Sub Löschen()
-        Dim Antw As BelletraMsgBoxResult
+        Dim Antw As EvrovanMsgBoxResult
 
-        Antw = BelletraMsgBox.Show("Aktuellen Datensatz wirklich löschen?", BelletraMsgBoxStyle.cmdbtnLöschen_cmdbtnCancel, "Löschen", "Nicht löschen", "ArtikelDetailsPreisgrupen", "Löschen", "Frage")
+        Antw = EvrovanMsgBox.Show("Aktuellen Datensatz wirklich löschen?", EvrovanMsgBoxStyle.cmdbtnLöschen_cmdbtnCancel, "Löschen", "Nicht löschen", "ArtikelDetailsPreisgrupen", "Löschen", "Frage")
 
-        If Antw = BelletraMsgBoxResult.Löschen Then
+        If Antw = EvrovanMsgBoxResult.Löschen Then
 
             bsRabattstaffel.RemoveCurrent()
             setDeleteItemsEnabled()
@@ -168,7 +168,7 @@ Public Class ArtikelDetailsStaffelrabatt
                 ' The edited quantity is compared with every other row; on a clash only the edited
                 ' cell is set to 0, the earlier row keeps its value.
                 If grdRabattStaffel.Rows(i).Cells(e.ColumnIndex).Value = grdRabattStaffel.Rows(e.RowIndex).Cells(e.ColumnIndex).Value And i <> e.RowIndex Then
-                    BelletraMsgBox.Show("Diese Menge wurde für diesen Artikel schon eingegeben. Menge wird auf 0 gesetzt", BelletraMsgBoxStyle.OKOnly)
+                    EvrovanMsgBox.Show("Diese Menge wurde für diesen Artikel schon eingegeben. Menge wird auf 0 gesetzt", EvrovanMsgBoxStyle.ButtonOKOnly)
                     grdRabattStaffel.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = 0
                 End If
             Next

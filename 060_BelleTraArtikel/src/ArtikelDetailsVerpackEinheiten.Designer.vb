@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelDetailsVerpackEinheiten
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -24,20 +24,20 @@ Partial Class ArtikelDetailsVerpackEinheiten
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ArtikelDetailsVerpackEinheiten))
-        Dim BelletraDataGridViewDefaultColumn1 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn2 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn3 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn4 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn5 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn6 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Me.btnPrev = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnNext = New Belletra.Basis.Controls.BelletraButton()
+        Dim BelletraDataGridViewDefaultColumn1 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn2 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn3 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn4 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn5 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn6 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Me.btnPrev = New Quatero.Controls.EvrovanButton()
+        Me.btnNext = New Quatero.Controls.EvrovanButton()
         Me.gbEAN = New System.Windows.Forms.GroupBox()
-        Me.bNavVerpackEinheiten = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavVerpackEinheiten = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.BindingNavigatorDeleteItem = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.grdVerpackEinheiten = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.BindingNavigatorDeleteItem = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.grdVerpackEinheiten = New Quatero.Controls.EvrovanDataGridView()
         Me.btnEnabledStatus = New System.Windows.Forms.Button()
         Me.bsVerpackEinheiten = New System.Windows.Forms.BindingSource(Me.components)
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
@@ -74,9 +74,9 @@ Partial Class ArtikelDetailsVerpackEinheiten
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Image
-        Me.btnPrev.BelletraClickOnEnter = False
-        Me.btnPrev.BelletraImageKey = "PfeilLinks"
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Image
+        Me.btnPrev.EvrovanClickOnEnter = False
+        Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
         'btnNext
         '
@@ -99,9 +99,9 @@ Partial Class ArtikelDetailsVerpackEinheiten
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Image
-        Me.btnNext.BelletraClickOnEnter = False
-        Me.btnNext.BelletraImageKey = "PfeilRechts"
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Image
+        Me.btnNext.EvrovanClickOnEnter = False
+        Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
         'gbEAN
         '
@@ -160,7 +160,7 @@ Partial Class ArtikelDetailsVerpackEinheiten
         Me.BindingNavigatorDeleteItem.Name = "BindingNavigatorDeleteItem"
         Me.BindingNavigatorDeleteItem.Size = New System.Drawing.Size(23, 22)
         Me.BindingNavigatorDeleteItem.Text = "BelletraSmallToolStripButton1"
-        Me.BindingNavigatorDeleteItem.BelletraImageKey = "Minus"
+        Me.BindingNavigatorDeleteItem.EvrovanImageKey = "Minus"
         '
         'grdVerpackEinheiten
         '
@@ -182,7 +182,7 @@ Partial Class ArtikelDetailsVerpackEinheiten
         '
         'grdVerpackEinheiten.BelletraDGVColsNotInvisible
         '
-        Me.grdVerpackEinheiten.BelletraDGVColsNotInvisible = Nothing
+        Me.grdVerpackEinheiten.EvrovanDGVColsNotInvisible = Nothing
         BelletraDataGridViewDefaultColumn1.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn1.Name = "colLinkID"
         BelletraDataGridViewDefaultColumn1.Visible = False
@@ -201,20 +201,20 @@ Partial Class ArtikelDetailsVerpackEinheiten
         BelletraDataGridViewDefaultColumn6.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn6.Name = "colButtonAuswahlFolder"
         BelletraDataGridViewDefaultColumn6.Width = 28
-        Me.grdVerpackEinheiten.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
-        Me.grdVerpackEinheiten.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
-        Me.grdVerpackEinheiten.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
-        Me.grdVerpackEinheiten.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
-        Me.grdVerpackEinheiten.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
-        Me.grdVerpackEinheiten.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
+        Me.grdVerpackEinheiten.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
+        Me.grdVerpackEinheiten.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
+        Me.grdVerpackEinheiten.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
+        Me.grdVerpackEinheiten.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
+        Me.grdVerpackEinheiten.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
+        Me.grdVerpackEinheiten.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
         '
         'grdVerpackEinheiten.BelletraDGVEditColumns
         '
-        Me.grdVerpackEinheiten.BelletraDGVEditColumns = Nothing
-        Me.grdVerpackEinheiten.BelletraDGVRegistryKey = "ArtikelDetailsEAN_grdEAN"
-        Me.grdVerpackEinheiten.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.NoInvisibleCols
-        Me.grdVerpackEinheiten.BelletraDGVShowColumnsMenue = False
-        Me.grdVerpackEinheiten.BelletraEnableSystemContextMenu = False
+        Me.grdVerpackEinheiten.EvrovanDGVEditColumns = Nothing
+        Me.grdVerpackEinheiten.EvrovanDGVRegistryKey = "ArtikelDetailsEAN_grdEAN"
+        Me.grdVerpackEinheiten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NoInvisibleCols
+        Me.grdVerpackEinheiten.EvrovanDGVShowColumnsMenue = False
+        Me.grdVerpackEinheiten.EvrovanEnableSystemContextMenu = False
         '
         'btnEnabledStatus
         '
@@ -281,8 +281,8 @@ Partial Class ArtikelDetailsVerpackEinheiten
         Me.Controls.Add(Me.btnPrev)
         Me.Name = "ArtikelDetailsVerpackEinheiten"
         Me.Text = "ArtikelDetailsEAN"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.gbEAN.ResumeLayout(False)
         CType(Me.bNavVerpackEinheiten, System.ComponentModel.ISupportInitialize).EndInit()
         Me.bNavVerpackEinheiten.ResumeLayout(False)
@@ -292,17 +292,17 @@ Partial Class ArtikelDetailsVerpackEinheiten
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents btnPrev As BelleTra.Basis.Controls.BelletraButton
-    Friend WithEvents btnNext As BelleTra.Basis.Controls.BelletraButton
+    Friend WithEvents btnPrev As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnNext As Quatero.Controls.EvrovanButton
     Friend WithEvents gbEAN As System.Windows.Forms.GroupBox
-    Friend WithEvents grdVerpackEinheiten As BelleTra.Basis.Controls.BelletraDataGridView
-    Friend WithEvents bNavVerpackEinheiten As BelleTra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents grdVerpackEinheiten As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bNavVerpackEinheiten As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents bsVerpackEinheiten As System.Windows.Forms.BindingSource
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents btnEnabledStatus As System.Windows.Forms.Button
-    Friend WithEvents BindingNavigatorDeleteItem As BelleTra.Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents BindingNavigatorDeleteItem As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents Artikelident As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents LieferantNr As System.Windows.Forms.DataGridViewComboBoxColumn
     Friend WithEvents EAN As System.Windows.Forms.DataGridViewTextBoxColumn

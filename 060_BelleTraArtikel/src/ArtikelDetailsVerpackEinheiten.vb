@@ -1,9 +1,9 @@
-Imports BelleTra.Basis.Datenbank
-Imports BelleTra.Basis.Forms
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Forms
 Imports BelleTra.Artikel.Allgemein
 
 Public Class ArtikelDetailsVerpackEinheiten
-    Inherits BelletraForm
+    Inherits EvrovanForm
     Implements IArtikelDetailForm
 
 #Region "Declares"
@@ -18,17 +18,17 @@ Public Class ArtikelDetailsVerpackEinheiten
 
         ' Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()
-        BelletraFormAutoBackColorEnabled = False
+        EvrovanFormAutoBackColorEnabled = False
 
-        BelletraFormControlsEnabledSetzen = True
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
-        BelletraFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
+        EvrovanFormControlsEnabledSetzen = True
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnNext)
+        EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnPrev)
 
-        BelletraFormMouseDownEnabled = True
+        EvrovanFormMouseDownEnabled = True
 
         MyBase.BackColor = Color.Transparent
 
-        BelletraFormTabWithEnterExcludeControls.Add(btnNext)
+        EvrovanFormTabWithEnterExcludeControls.Add(btnNext)
 
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
         m_Artikel = nArtikel
@@ -115,7 +115,7 @@ Public Class ArtikelDetailsVerpackEinheiten
 
     Private Sub Löschen()
         ' DefaultButton2 makes "Nicht löschen" the default, so pressing Enter keeps the row.
-        If BelletraMsgBox.Show("Aktuellen Datensatz wirklich löschen?", BelletraMsgBoxStyle.Question Or BelletraMsgBoxStyle.DefaultButton2, "Löschen", "Nicht löschen", "ArtikelDetailsVerpackEinheiten", "Löschen", "Frage") = BelletraMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Aktuellen Datensatz wirklich löschen?", EvrovanMsgBoxStyle.PictureInformation Or EvrovanMsgBoxStyle.DefaultButtonNo, "Löschen", "Nicht löschen", "ArtikelDetailsVerpackEinheiten", "Löschen", "Frage") = EvrovanMsgBoxResult.EvrovanYes Then
             bsVerpackEinheiten.RemoveCurrent()
             setDeleteItemsEnabled()
         End If

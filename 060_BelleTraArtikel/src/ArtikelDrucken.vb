@@ -42,9 +42,9 @@ Public Class ArtikelDrucken
     ''' </summary>
     Public Shared Function getDruckengineObject() As lorreZo.FormAusdrucke
         Dim b As New lorreZo.FormAusdrucke
-        b.Datenpfad = Basis.App.ProgPfad.DatenPfad
-        b.LokalerPfad = Basis.App.ProgPfad.LokalerPfad
-        b.ConnectString = Belletra.Basis.Datenbank.SQLConnect.ConnectionString
+        b.Datenpfad = Quatero.Basis.App.ProgPfad.DatenPfad
+        b.LokalerPfad = Quatero.Basis.App.ProgPfad.LokalerPfad
+        b.ConnectString = Quatero.Basis.Datenbank.SQLConnect.ConnectionString
         Return b
     End Function
 

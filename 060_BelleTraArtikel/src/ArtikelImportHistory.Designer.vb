@@ -29,7 +29,7 @@ Partial Class ArtikelImportHistory
         Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.cmd_Löschen = New System.Windows.Forms.Button()
         Me.cmdAlleAnzeigen = New System.Windows.Forms.Button()
-        Me.grdArtikel = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.grdArtikel = New Quatero.Controls.EvrovanDataGridView()
         Me.Artikelident = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ISBN = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Matchcode = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -81,10 +81,10 @@ Partial Class ArtikelImportHistory
         Me.grdArtikel.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdArtikel.Size = New System.Drawing.Size(482, 297)
         Me.grdArtikel.TabIndex = 0
-        Me.grdArtikel.BelletraDGVColsNotInvisible = Nothing
-        Me.grdArtikel.BelletraDGVEditColumns = Nothing
-        Me.grdArtikel.BelletraDGVRegistryKey = ""
-        Me.grdArtikel.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.RechnerUndCUser
+        Me.grdArtikel.EvrovanDGVColsNotInvisible = Nothing
+        Me.grdArtikel.EvrovanDGVEditColumns = Nothing
+        Me.grdArtikel.EvrovanDGVRegistryKey = ""
+        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.RechnerUndCUser
         '
         'Artikelident
         '
@@ -153,7 +153,7 @@ Partial Class ArtikelImportHistory
         Me.ResumeLayout(false)
 
 End Sub
-    Friend WithEvents grdArtikel As Belletra.Basis.Controls.BelletraDataGridView
+    Friend WithEvents grdArtikel As Quatero.Controls.EvrovanDataGridView
     Friend WithEvents cmd_Löschen As System.Windows.Forms.Button
     Friend WithEvents cmdAlleAnzeigen As System.Windows.Forms.Button
     Friend WithEvents Artikelident As System.Windows.Forms.DataGridViewTextBoxColumn

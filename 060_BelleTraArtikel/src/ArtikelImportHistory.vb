@@ -79,8 +79,8 @@ Public Class ArtikelImportHistory
 
         If (m_AlleAnzeigen = True) Then
             ' A confirmation is asked only before deleting every workstation's history.
-            Dim result As Belletra.Basis.Forms.BelletraMsgBoxResult = Belletra.Basis.Forms.BelletraMsgBox.Show("Soll wirklich die Importhistorie ALLER Benutzer gelöscht werden?", Belletra.Basis.Forms.BelletraMsgBoxStyle.YesNo)
-            If (result = Belletra.Basis.Forms.BelletraMsgBoxResult.Yes) Then
+            Dim result As Quatero.Basis.Forms.EvrovanMsgBoxResult = Quatero.Basis.Forms.EvrovanMsgBox.Show("Soll wirklich die Importhistorie ALLER Benutzer gelöscht werden?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo)
+            If (result = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes) Then
                 Allgemein.ArtikelConnect.SqlConnector.RunSql("DELETE FROM dbo.L_SQL_LetzteImportierteArtikel", True, True, 30)
             End If
         Else

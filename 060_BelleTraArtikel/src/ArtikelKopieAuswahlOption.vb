@@ -1,8 +1,8 @@
-Imports BelleTra.Basis.Registry
+Imports Quatero.Basis.Registry
 
 Public Class ArtikelKopieAuswahlOption
     Public Property CopyArtikelImportBlockierungen As Boolean
-    Private m_RegSection As RegistrySection = BelleTra.Basis.Registry.RegistrySection.Options_Local
+    Private m_RegSection As RegistrySection = Quatero.Basis.Registry.RegistrySection.Options_Local
 
     Sub New()
 

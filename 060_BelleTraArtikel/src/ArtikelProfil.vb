@@ -1,5 +1,5 @@
-Imports BelleTra.Basis
-Imports BelleTra.Basis.Datentypen
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
 Imports BelleTra.Basis.Diagnose
 
 ''' <summary>

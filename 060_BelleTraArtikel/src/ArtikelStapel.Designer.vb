@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelStapel
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -23,9 +23,9 @@ Partial Class ArtikelStapel
         Dim NodeStapelBearbeiten As System.Windows.Forms.TreeNode = New System.Windows.Forms.TreeNode("Bearbeiten")
         Dim NodeStapelImport As System.Windows.Forms.TreeNode = New System.Windows.Forms.TreeNode("Import")
         Dim NodeWichtigeVerlage As System.Windows.Forms.TreeNode = New System.Windows.Forms.TreeNode("Wichtige Verlage eintragen")
-        Me.SubFormHolder1 = New Belletra.Basis.Controls.SubFormHolder()
+        Me.SubFormHolder1 = New Quatero.Controls.SubFormHolder()
         Me.trvNavigation = New System.Windows.Forms.TreeView()
-        Me.SubFormHolder2 = New Belletra.Basis.Controls.SubFormHolder()
+        Me.SubFormHolder2 = New Quatero.Controls.SubFormHolder()
         Me.SuspendLayout()
         '
         'SubFormHolder1
@@ -89,14 +89,14 @@ Partial Class ArtikelStapel
         Me.Margin = New System.Windows.Forms.Padding(6, 8, 6, 8)
         Me.MinimumSize = New System.Drawing.Size(873, 541)
         Me.Name = "ArtikelStapel"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
-        Me.BelletraFormWindowSaveOption = Belletra.Basis.FormsCore.UtilFormWindowSaveOption.keine
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.keine
         Me.Text = "Stapelverarbeitung"
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents SubFormHolder1 As Belletra.Basis.Controls.SubFormHolder
+    Friend WithEvents SubFormHolder1 As Quatero.Controls.SubFormHolder
     Friend WithEvents trvNavigation As System.Windows.Forms.TreeView
-    Friend WithEvents SubFormHolder2 As Belletra.Basis.Controls.SubFormHolder
+    Friend WithEvents SubFormHolder2 As Quatero.Controls.SubFormHolder
 End Class

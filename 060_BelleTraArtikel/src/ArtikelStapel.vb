@@ -1,14 +1,14 @@
 Imports BelleTra.Artikel.Allgemein
-Imports BelleTra.Basis
-Imports BelleTra.Basis.App
-Imports BelleTra.Basis.Controls
-Imports BelleTra.Basis.FormsCore
-Imports BelleTra.Basis.Forms
-Imports BelleTra.Basis.Registry
+Imports Quatero.Basis
+Imports Quatero.Basis.App
+Imports Quatero.Controls
+Imports Quatero.Basis.FormsCore
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.Registry
 Imports BelleTra.Basis.Utils
 Imports BelleTra.Basis.DB.Liste
 Public Class ArtikelStapel
-    Inherits BelletraForm
+    Inherits EvrovanForm
     Public Sub New()
         Me.New(New ArtikelStapelOption(ArtikelStapelListeFunkAuswahl.Listen))
     End Sub

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelStapelBearbeiten
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -21,54 +21,54 @@ Partial Class ArtikelStapelBearbeiten
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ArtikelStapelBearbeiten))
-        Dim BelletraDataGridViewDefaultColumn1 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn2 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn3 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn4 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn5 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn6 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn7 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn8 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn9 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn10 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn11 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn12 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn13 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn14 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn15 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn16 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn17 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn18 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn19 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn20 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn21 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn22 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn23 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn24 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn25 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn26 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn27 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn28 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn29 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn30 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn31 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn32 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn33 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn34 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn35 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn36 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn37 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn38 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn39 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn40 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn41 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn42 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn43 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn44 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn45 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
-        Dim BelletraDataGridViewDefaultColumn46 As Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn = New Belletra.Basis.Controls.BelletraDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn1 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn2 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn3 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn4 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn5 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn6 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn7 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn8 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn9 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn10 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn11 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn12 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn13 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn14 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn15 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn16 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn17 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn18 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn19 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn20 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn21 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn22 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn23 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn24 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn25 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn26 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn27 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn28 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn29 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn30 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn31 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn32 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn33 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn34 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn35 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn36 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn37 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn38 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn39 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn40 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn41 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn42 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn43 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn44 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn45 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
+        Dim BelletraDataGridViewDefaultColumn46 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.bNavData = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavData = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorMovePreviousItem = New System.Windows.Forms.ToolStripButton()
         Me.BindingNavigatorMoveFirstItem = New System.Windows.Forms.ToolStripButton()
@@ -78,28 +78,28 @@ Partial Class ArtikelStapelBearbeiten
         Me.LblGesamtCount = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorMoveNextItem = New System.Windows.Forms.ToolStripButton()
         Me.BindingNavigatorMoveLastItem = New System.Windows.Forms.ToolStripButton()
-        Me.btnSpeichern = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
-        Me.grdTabelle = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.btnSpeichern = New Quatero.Controls.EvrovanSmallToolStripButton()
+        Me.grdTabelle = New Quatero.Controls.EvrovanDataGridView()
         Me.grpSelektion = New System.Windows.Forms.GroupBox()
-        Me.cmbVerknüpf1 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbVerknüpf1 = New Quatero.Controls.EvrovanComboBox()
         Me.chkMarkiert2 = New System.Windows.Forms.CheckBox()
         Me.chkMarkiert1 = New System.Windows.Forms.CheckBox()
         Me.lblVergleichStrich2 = New System.Windows.Forms.Label()
-        Me.txtVergleichBis2 = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtVergleichVon2 = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.cmbVerknüpf2 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.txtVergleichMit2 = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.cmbVergleich2 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.cmbFeld2 = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.txtVergleichBis2 = New Quatero.Controls.EvrovanTextBox()
+        Me.txtVergleichVon2 = New Quatero.Controls.EvrovanTextBox()
+        Me.cmbVerknüpf2 = New Quatero.Controls.EvrovanComboBox()
+        Me.txtVergleichMit2 = New Quatero.Controls.EvrovanTextBox()
+        Me.cmbVergleich2 = New Quatero.Controls.EvrovanComboBox()
+        Me.cmbFeld2 = New Quatero.Controls.EvrovanComboBox()
         Me.lblVergleichStrich1 = New System.Windows.Forms.Label()
-        Me.txtVergleichBis1 = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtVergleichVon1 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtVergleichBis1 = New Quatero.Controls.EvrovanTextBox()
+        Me.txtVergleichVon1 = New Quatero.Controls.EvrovanTextBox()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.cmbVergleich1 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.cmbFeld1 = New Belletra.Basis.Controls.BelletraComboBox()
-        Me.btnAnzeigen = New Belletra.Basis.Controls.BelletraButton()
+        Me.cmbVergleich1 = New Quatero.Controls.EvrovanComboBox()
+        Me.cmbFeld1 = New Quatero.Controls.EvrovanComboBox()
+        Me.btnAnzeigen = New Quatero.Controls.EvrovanButton()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.txtVergleichMit1 = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.txtVergleichMit1 = New Quatero.Controls.EvrovanTextBox()
         Me.bsData = New System.Windows.Forms.BindingSource(Me.components)
         Me.GroupBox1.SuspendLayout()
         CType(Me.bNavData, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -230,7 +230,7 @@ Partial Class ArtikelStapelBearbeiten
         Me.btnSpeichern.Name = "btnSpeichern"
         Me.btnSpeichern.Size = New System.Drawing.Size(87, 22)
         Me.btnSpeichern.Text = "Speichern"
-        Me.btnSpeichern.BelletraImageKey = "Speichern"
+        Me.btnSpeichern.EvrovanImageKey = "Speichern"
         '
         'grdTabelle
         '
@@ -252,7 +252,7 @@ Partial Class ArtikelStapelBearbeiten
         Me.grdTabelle.ShowCellToolTips = False
         Me.grdTabelle.Size = New System.Drawing.Size(677, 370)
         Me.grdTabelle.TabIndex = 13
-        Me.grdTabelle.BelletraDGVColsNotInvisible = Nothing
+        Me.grdTabelle.EvrovanDGVColsNotInvisible = Nothing
         BelletraDataGridViewDefaultColumn1.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn1.Name = "ID"
         BelletraDataGridViewDefaultColumn1.Visible = False
@@ -414,56 +414,56 @@ Partial Class ArtikelStapelBearbeiten
         BelletraDataGridViewDefaultColumn46.DisplayIndex = 0
         BelletraDataGridViewDefaultColumn46.Name = "AnzahlDebitoren"
         BelletraDataGridViewDefaultColumn46.Visible = False
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn7)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn8)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn9)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn10)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn11)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn12)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn13)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn14)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn15)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn16)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn17)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn18)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn19)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn20)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn21)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn22)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn23)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn24)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn25)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn26)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn27)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn28)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn29)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn30)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn31)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn32)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn33)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn34)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn35)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn36)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn37)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn38)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn39)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn40)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn41)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn42)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn43)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn44)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn45)
-        Me.grdTabelle.BelletraDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn46)
-        Me.grdTabelle.BelletraDGVEditColumns = Nothing
-        Me.grdTabelle.BelletraDGVRegistryKey = "ArtikelLibrasStapelverarbeitung_grdAuswahl"
-        Me.grdTabelle.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.Invisible
-        Me.grdTabelle.BelletraDGVStyle = True
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn1)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn2)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn3)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn4)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn5)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn7)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn8)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn9)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn10)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn11)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn12)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn13)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn14)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn15)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn16)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn17)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn18)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn19)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn20)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn21)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn22)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn23)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn24)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn25)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn26)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn27)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn28)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn29)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn30)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn31)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn32)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn33)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn34)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn35)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn36)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn37)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn38)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn39)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn40)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn41)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn42)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn43)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn44)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn45)
+        Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn46)
+        Me.grdTabelle.EvrovanDGVEditColumns = Nothing
+        Me.grdTabelle.EvrovanDGVRegistryKey = "ArtikelLibrasStapelverarbeitung_grdAuswahl"
+        Me.grdTabelle.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Invisible
+        Me.grdTabelle.EvrovanDGVStyle = True
         '
         'grpSelektion
         '
@@ -545,16 +545,16 @@ Partial Class ArtikelStapelBearbeiten
         Me.txtVergleichBis2.Size = New System.Drawing.Size(63, 20)
         Me.txtVergleichBis2.TabIndex = 38
         Me.txtVergleichBis2.Tag = "VergleichVonBis"
-        Me.txtVergleichBis2.BelletraDataBoundProzentBox = False
-        Me.txtVergleichBis2.BelletraFormatEnabled = False
-        Me.txtVergleichBis2.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichBis2.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Unknown
-        Me.txtVergleichBis2.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichBis2.BelletraOnFocusTextSelected = False
-        Me.txtVergleichBis2.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichBis2.BelletraProzentText = "0,00000"
-        Me.txtVergleichBis2.BelletraSetDefaultValue = True
-        Me.txtVergleichBis2.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichBis2.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichBis2.EvrovanFormatEnabled = False
+        Me.txtVergleichBis2.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichBis2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtVergleichBis2.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichBis2.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichBis2.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichBis2.EvrovanProzentText = "0,00000"
+        Me.txtVergleichBis2.EvrovanSetDefaultValue = True
+        Me.txtVergleichBis2.EvrovanWinContextMenuEnabled = True
         Me.txtVergleichBis2.Visible = False
         '
         'txtVergleichVon2
@@ -564,16 +564,16 @@ Partial Class ArtikelStapelBearbeiten
         Me.txtVergleichVon2.Size = New System.Drawing.Size(63, 20)
         Me.txtVergleichVon2.TabIndex = 37
         Me.txtVergleichVon2.Tag = "VergleichVonBis"
-        Me.txtVergleichVon2.BelletraDataBoundProzentBox = False
-        Me.txtVergleichVon2.BelletraFormatEnabled = False
-        Me.txtVergleichVon2.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichVon2.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Unknown
-        Me.txtVergleichVon2.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichVon2.BelletraOnFocusTextSelected = False
-        Me.txtVergleichVon2.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichVon2.BelletraProzentText = "0,00000"
-        Me.txtVergleichVon2.BelletraSetDefaultValue = True
-        Me.txtVergleichVon2.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichVon2.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichVon2.EvrovanFormatEnabled = False
+        Me.txtVergleichVon2.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichVon2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtVergleichVon2.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichVon2.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichVon2.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichVon2.EvrovanProzentText = "0,00000"
+        Me.txtVergleichVon2.EvrovanSetDefaultValue = True
+        Me.txtVergleichVon2.EvrovanWinContextMenuEnabled = True
         Me.txtVergleichVon2.Visible = False
         '
         'cmbVerknüpf2
@@ -592,16 +592,16 @@ Partial Class ArtikelStapelBearbeiten
         Me.txtVergleichMit2.Size = New System.Drawing.Size(135, 20)
         Me.txtVergleichMit2.TabIndex = 35
         Me.txtVergleichMit2.Tag = "VergleichStandard"
-        Me.txtVergleichMit2.BelletraDataBoundProzentBox = False
-        Me.txtVergleichMit2.BelletraFormatEnabled = False
-        Me.txtVergleichMit2.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichMit2.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Unknown
-        Me.txtVergleichMit2.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichMit2.BelletraOnFocusTextSelected = False
-        Me.txtVergleichMit2.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichMit2.BelletraProzentText = "0,00000"
-        Me.txtVergleichMit2.BelletraSetDefaultValue = True
-        Me.txtVergleichMit2.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichMit2.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichMit2.EvrovanFormatEnabled = False
+        Me.txtVergleichMit2.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichMit2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtVergleichMit2.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichMit2.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichMit2.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichMit2.EvrovanProzentText = "0,00000"
+        Me.txtVergleichMit2.EvrovanSetDefaultValue = True
+        Me.txtVergleichMit2.EvrovanWinContextMenuEnabled = True
         '
         'cmbVergleich2
         '
@@ -638,16 +638,16 @@ Partial Class ArtikelStapelBearbeiten
         Me.txtVergleichBis1.Size = New System.Drawing.Size(63, 20)
         Me.txtVergleichBis1.TabIndex = 31
         Me.txtVergleichBis1.Tag = "VergleichVonBis"
-        Me.txtVergleichBis1.BelletraDataBoundProzentBox = False
-        Me.txtVergleichBis1.BelletraFormatEnabled = False
-        Me.txtVergleichBis1.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichBis1.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Unknown
-        Me.txtVergleichBis1.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichBis1.BelletraOnFocusTextSelected = False
-        Me.txtVergleichBis1.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichBis1.BelletraProzentText = "0,00000"
-        Me.txtVergleichBis1.BelletraSetDefaultValue = True
-        Me.txtVergleichBis1.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichBis1.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichBis1.EvrovanFormatEnabled = False
+        Me.txtVergleichBis1.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichBis1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtVergleichBis1.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichBis1.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichBis1.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichBis1.EvrovanProzentText = "0,00000"
+        Me.txtVergleichBis1.EvrovanSetDefaultValue = True
+        Me.txtVergleichBis1.EvrovanWinContextMenuEnabled = True
         Me.txtVergleichBis1.Visible = False
         '
         'txtVergleichVon1
@@ -657,16 +657,16 @@ Partial Class ArtikelStapelBearbeiten
         Me.txtVergleichVon1.Size = New System.Drawing.Size(63, 20)
         Me.txtVergleichVon1.TabIndex = 30
         Me.txtVergleichVon1.Tag = "VergleichVonBis"
-        Me.txtVergleichVon1.BelletraDataBoundProzentBox = False
-        Me.txtVergleichVon1.BelletraFormatEnabled = False
-        Me.txtVergleichVon1.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichVon1.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Unknown
-        Me.txtVergleichVon1.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichVon1.BelletraOnFocusTextSelected = False
-        Me.txtVergleichVon1.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichVon1.BelletraProzentText = "0,00000"
-        Me.txtVergleichVon1.BelletraSetDefaultValue = True
-        Me.txtVergleichVon1.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichVon1.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichVon1.EvrovanFormatEnabled = False
+        Me.txtVergleichVon1.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichVon1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtVergleichVon1.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichVon1.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichVon1.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichVon1.EvrovanProzentText = "0,00000"
+        Me.txtVergleichVon1.EvrovanSetDefaultValue = True
+        Me.txtVergleichVon1.EvrovanWinContextMenuEnabled = True
         Me.txtVergleichVon1.Visible = False
         '
         'Label3
@@ -720,9 +720,9 @@ Partial Class ArtikelStapelBearbeiten
         Me.btnAnzeigen.Belletra_BorderRadius = 0
         Me.btnAnzeigen.Belletra_BorderSize = 1
         Me.btnAnzeigen.Belletra_UseCustomFlatDesign = False
-        Me.btnAnzeigen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnAnzeigen.BelletraClickOnEnter = False
-        Me.btnAnzeigen.BelletraImageKey = "Zuweisen"
+        Me.btnAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnAnzeigen.EvrovanClickOnEnter = False
+        Me.btnAnzeigen.EvrovanImageKey = "Zuweisen"
         '
         'Label1
         '
@@ -740,16 +740,16 @@ Partial Class ArtikelStapelBearbeiten
         Me.txtVergleichMit1.Size = New System.Drawing.Size(135, 20)
         Me.txtVergleichMit1.TabIndex = 39
         Me.txtVergleichMit1.Tag = "VergleichStandard"
-        Me.txtVergleichMit1.BelletraDataBoundProzentBox = False
-        Me.txtVergleichMit1.BelletraFormatEnabled = False
-        Me.txtVergleichMit1.BelletraFormatString = "#,##0.00"
-        Me.txtVergleichMit1.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Unknown
-        Me.txtVergleichMit1.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtVergleichMit1.BelletraOnFocusTextSelected = False
-        Me.txtVergleichMit1.BelletraProzentAusgabeAktivieren = False
-        Me.txtVergleichMit1.BelletraProzentText = "0,00000"
-        Me.txtVergleichMit1.BelletraSetDefaultValue = True
-        Me.txtVergleichMit1.BelletraWinContextMenuEnabled = True
+        Me.txtVergleichMit1.EvrovanDataBoundProzentBox = False
+        Me.txtVergleichMit1.EvrovanFormatEnabled = False
+        Me.txtVergleichMit1.EvrovanFormatString = "#,##0.00"
+        Me.txtVergleichMit1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
+        Me.txtVergleichMit1.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtVergleichMit1.EvrovanOnFocusTextSelected = False
+        Me.txtVergleichMit1.EvrovanProzentAusgabeAktivieren = False
+        Me.txtVergleichMit1.EvrovanProzentText = "0,00000"
+        Me.txtVergleichMit1.EvrovanSetDefaultValue = True
+        Me.txtVergleichMit1.EvrovanWinContextMenuEnabled = True
         '
         'ArtikelStapelBearbeiten
         '
@@ -759,9 +759,9 @@ Partial Class ArtikelStapelBearbeiten
         Me.Controls.Add(Me.GroupBox1)
         Me.Margin = New System.Windows.Forms.Padding(6, 8, 6, 8)
         Me.Name = "ArtikelStapelBearbeiten"
-        Me.BelletraFormAutoBackColorEnabled = False
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = -67
+        Me.EvrovanFormAutoBackColorEnabled = False
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = -67
         Me.GroupBox1.ResumeLayout(False)
         CType(Me.bNavData, System.ComponentModel.ISupportInitialize).EndInit()
         Me.bNavData.ResumeLayout(False)
@@ -774,31 +774,31 @@ Partial Class ArtikelStapelBearbeiten
 
     End Sub
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents cmbFeld1 As Belletra.Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbFeld1 As Quatero.Controls.EvrovanComboBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents btnAnzeigen As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnAnzeigen As Quatero.Controls.EvrovanButton
     Friend WithEvents grpSelektion As System.Windows.Forms.GroupBox
     Friend WithEvents lblVergleichStrich2 As System.Windows.Forms.Label
-    Friend WithEvents txtVergleichBis2 As Basis.Controls.BelletraTextBox
-    Friend WithEvents txtVergleichVon2 As Basis.Controls.BelletraTextBox
-    Friend WithEvents cmbVerknüpf2 As Basis.Controls.BelletraComboBox
-    Friend WithEvents txtVergleichMit2 As Basis.Controls.BelletraTextBox
-    Friend WithEvents cmbVergleich2 As Basis.Controls.BelletraComboBox
-    Friend WithEvents cmbFeld2 As Basis.Controls.BelletraComboBox
+    Friend WithEvents txtVergleichBis2 As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtVergleichVon2 As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents cmbVerknüpf2 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents txtVergleichMit2 As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents cmbVergleich2 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents cmbFeld2 As Quatero.Controls.EvrovanComboBox
     Friend WithEvents lblVergleichStrich1 As System.Windows.Forms.Label
-    Friend WithEvents txtVergleichBis1 As Basis.Controls.BelletraTextBox
-    Friend WithEvents txtVergleichVon1 As Basis.Controls.BelletraTextBox
+    Friend WithEvents txtVergleichBis1 As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtVergleichVon1 As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents cmbVergleich1 As Basis.Controls.BelletraComboBox
-    Friend WithEvents txtVergleichMit1 As Basis.Controls.BelletraTextBox
+    Friend WithEvents cmbVergleich1 As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents txtVergleichMit1 As Quatero.Controls.EvrovanTextBox
     Friend WithEvents chkMarkiert2 As Windows.Forms.CheckBox
     Friend WithEvents chkMarkiert1 As Windows.Forms.CheckBox
-    Friend WithEvents grdTabelle As Basis.Controls.BelletraDataGridView
-    Friend WithEvents bNavData As Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents grdTabelle As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bNavData As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripSeparator1 As Windows.Forms.ToolStripSeparator
     Friend WithEvents btnAktualisieren As Windows.Forms.ToolStripButton
-    Friend WithEvents cmbVerknüpf1 As Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbVerknüpf1 As Quatero.Controls.EvrovanComboBox
     Friend WithEvents bsData As Windows.Forms.BindingSource
     Friend WithEvents BindingNavigatorMovePreviousItem As Windows.Forms.ToolStripButton
     Friend WithEvents BindingNavigatorMoveFirstItem As Windows.Forms.ToolStripButton
@@ -806,5 +806,5 @@ Partial Class ArtikelStapelBearbeiten
     Friend WithEvents LblGesamtCount As Windows.Forms.ToolStripLabel
     Friend WithEvents BindingNavigatorMoveNextItem As Windows.Forms.ToolStripButton
     Friend WithEvents BindingNavigatorMoveLastItem As Windows.Forms.ToolStripButton
-    Friend WithEvents btnSpeichern As Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents btnSpeichern As Quatero.Controls.EvrovanSmallToolStripButton
 End Class

@@ -1,19 +1,19 @@
 Imports BelleTra.Artikel.Allgemein
-Imports Belletra.Basis
-Imports Belletra.Basis.Controls
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis
+Imports Quatero.Controls
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Forms
 
 ''' <summary>
 ''' Batch editing of Artikel: two filter rows build a WHERE clause, matching rows load into an
 ''' editable grid, and Speichern writes the changes back.
 ''' </summary>
 Public Class ArtikelStapelBearbeiten
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
     Implements IArtikelStapelFOrm
 #Region "Membervariablen"
-    Private m_SqlReTabelle As Belletra.Basis.Datenbank.SqlConnectResult
+    Private m_SqlReTabelle As Quatero.Basis.Datenbank.SqlConnectResult
 
     Private m_ArtikelStapelOption As ArtikelStapelOption
 
@@ -223,7 +223,7 @@ Public Class ArtikelStapelBearbeiten
     Private Sub LoadVerknüpfCombo(cmb As System.Windows.Forms.ComboBox)
         ' The string holds value;display pairs, where -1 means no link. The values must match
         ' the ArtikelEingrenzFilterVerknüpfungOption members that FilterBasteln selects on.
-        cmb.DataSource = Belletra.Basis.Controls.ComboBoxWert.GetComboBoxDataTable("-1;--;0;Und;1;Oder")
+        cmb.DataSource = Quatero.Controls.ComboBoxWert.GetComboBoxDataTable("-1;--;0;Und;1;Oder")
         cmb.DisplayMember = "Display"
         cmb.ValueMember = "Value"
     End Sub
@@ -231,7 +231,7 @@ Public Class ArtikelStapelBearbeiten
     Private Sub LoadVergleichCombo(cmb As System.Windows.Forms.ComboBox)
         ' The values must match the ArtikelEingrenzFilterVergleichOption members that
         ' GetVergleichString selects on. The list order is display order, not value order.
-        cmb.DataSource = Belletra.Basis.Controls.ComboBoxWert.GetComboBoxDataTable(
+        cmb.DataSource = Quatero.Controls.ComboBoxWert.GetComboBoxDataTable(
             "-1; ;0;gleich;9;startet mit;10;endet mit;11;beinhaltet;1;ungleich;2;kleiner als;3;größer als;4;kleiner oder gleich;5;" &
             "größer oder gleich;6;von... bis...;7;leer;8;nicht leer")
         cmb.DisplayMember = "Display"
@@ -258,7 +258,7 @@ Public Class ArtikelStapelBearbeiten
         LoadVergleichCombo(cmbVergleich1)
         LoadVergleichCombo(cmbVergleich2)
 
-        m_MaxAnzahlSätze = Belletra.Basis.Vorgaben.VorgabeInt.GetVorgabewert("Artikel_StapelBearb_MaxAnzahlSätze", 10000)
+        m_MaxAnzahlSätze = Quatero.Basis.Vorgaben.VorgabeInt.GetVorgabewert("Artikel_StapelBearb_MaxAnzahlSätze", 10000)
     End Sub
 
     Private Sub btnZuweisen_Click(sender As Object, e As EventArgs)
@@ -348,7 +348,7 @@ Public Class ArtikelStapelBearbeiten
             Dim strReturn As String = UtilString.NZ(cmbFeldName.Text)
 
             If UtilString.IsStringLeer(strReturn) Then
-                BelletraMsgBox.Show("Bitte geben Sie ein gültiges Feld an")
+                EvrovanMsgBox.Show("Bitte geben Sie ein gültiges Feld an")
                 cmbFeldName.Focus()
                 Return ""
             End If
@@ -356,7 +356,7 @@ Public Class ArtikelStapelBearbeiten
             ' A comparison is required only when no checkbox is shown, because flag fields
             ' need none.
             If UtilString.IsStringLeer(grpSelektion.Controls("cmbVergleich" & nCmbNummer).Text) AndAlso Not grpSelektion.Controls("chkMarkiert" & nCmbNummer).Visible Then
-                BelletraMsgBox.Show("Bitte geben Sie einen gültigen Vergleich an")
+                EvrovanMsgBox.Show("Bitte geben Sie einen gültigen Vergleich an")
                 grpSelektion.Controls("cmbVergleich" & nCmbNummer).Focus()
                 Return ""
             End If
@@ -546,14 +546,14 @@ Public Class ArtikelStapelBearbeiten
     ''' otherwise. With Meldung False, changes are saved without asking. If SaveChanges throws,
     ''' Edited stays True.
     ''' </summary>
-    Public Function Speichern(Meldung As Boolean) As BelletraMsgBoxResult
-        If m_SqlReTabelle Is Nothing Then Return BelletraMsgBoxResult.No
+    Public Function Speichern(Meldung As Boolean) As EvrovanMsgBoxResult
+        If m_SqlReTabelle Is Nothing Then Return EvrovanMsgBoxResult.EvrovanNo
 
         If Edited Then
             If Meldung Then
-                Dim Antwort As BelletraMsgBoxResult = BelletraMsgBox.Show("Änderungen an Tabelle Artikel speichern?", BelletraMsgBoxStyle.YesNo, "Speichern", "Nicht speichern", "Frage")
+                Dim Antwort As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Änderungen an Tabelle Artikel speichern?", EvrovanMsgBoxStyle.ButtonYesNo, "Speichern", "Nicht speichern", "Frage")
                 Select Case Antwort
-                    Case BelletraMsgBoxResult.Yes
+                    Case EvrovanMsgBoxResult.EvrovanYes
                         'weiter mit Speicherung
                     Case Else
                         Return Antwort
@@ -567,7 +567,7 @@ Public Class ArtikelStapelBearbeiten
             m_SqlReTabelle.SaveChanges()
             Edited = False
         End If
-        Return BelletraMsgBoxResult.Yes
+        Return EvrovanMsgBoxResult.EvrovanYes
     End Function
 
     Private Sub btnSpeichern_Click(sender As Object, e As EventArgs) Handles btnSpeichern.Click

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelStapelEingrenzung
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -25,14 +25,14 @@ Partial Class ArtikelStapelEingrenzung
         Me.Label7 = New System.Windows.Forms.Label()
         Me.Label8 = New System.Windows.Forms.Label()
         Me.Label9 = New System.Windows.Forms.Label()
-        Me.txtISBNVon = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.txtISBNBis = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.cmbMatchcodeVon = New Belletra.Basis.Controls.BelletraComboBoxJustInTime()
-        Me.cmbVerlagVon = New Belletra.Basis.Controls.BelletraComboBoxJustInTime()
-        Me.cmbVerlagBis = New Belletra.Basis.Controls.BelletraComboBoxJustInTime()
-        Me.cmbMatchcodeBis = New Belletra.Basis.Controls.BelletraComboBoxJustInTime()
-        Me.cmbBezeichnungBis = New Belletra.Basis.Controls.BelletraComboBoxJustInTime()
-        Me.cmbBezeichnungVon = New Belletra.Basis.Controls.BelletraComboBoxJustInTime()
+        Me.txtISBNVon = New Quatero.Controls.EvrovanTextBox()
+        Me.txtISBNBis = New Quatero.Controls.EvrovanTextBox()
+        Me.cmbMatchcodeVon = New Quatero.Controls.EvrovanComboBoxJustInTime()
+        Me.cmbVerlagVon = New Quatero.Controls.EvrovanComboBoxJustInTime()
+        Me.cmbVerlagBis = New Quatero.Controls.EvrovanComboBoxJustInTime()
+        Me.cmbMatchcodeBis = New Quatero.Controls.EvrovanComboBoxJustInTime()
+        Me.cmbBezeichnungBis = New Quatero.Controls.EvrovanComboBoxJustInTime()
+        Me.cmbBezeichnungVon = New Quatero.Controls.EvrovanComboBoxJustInTime()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.SuspendLayout()
@@ -104,16 +104,16 @@ Partial Class ArtikelStapelEingrenzung
         Me.txtISBNVon.MaxLength = 40
         Me.txtISBNVon.Name = "txtISBNVon"
         Me.txtISBNVon.Size = New System.Drawing.Size(198, 26)
-        Me.txtISBNVon.BelletraDataBoundProzentBox = False
-        Me.txtISBNVon.BelletraFormatEnabled = False
-        Me.txtISBNVon.BelletraFormatString = "#,##0.00"
-        Me.txtISBNVon.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimal
-        Me.txtISBNVon.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtISBNVon.BelletraOnFocusTextSelected = False
-        Me.txtISBNVon.BelletraProzentAusgabeAktivieren = False
-        Me.txtISBNVon.BelletraProzentText = "0,00000"
-        Me.txtISBNVon.BelletraSetDefaultValue = True
-        Me.txtISBNVon.BelletraWinContextMenuEnabled = True
+        Me.txtISBNVon.EvrovanDataBoundProzentBox = False
+        Me.txtISBNVon.EvrovanFormatEnabled = False
+        Me.txtISBNVon.EvrovanFormatString = "#,##0.00"
+        Me.txtISBNVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtISBNVon.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtISBNVon.EvrovanOnFocusTextSelected = False
+        Me.txtISBNVon.EvrovanProzentAusgabeAktivieren = False
+        Me.txtISBNVon.EvrovanProzentText = "0,00000"
+        Me.txtISBNVon.EvrovanSetDefaultValue = True
+        Me.txtISBNVon.EvrovanWinContextMenuEnabled = True
         Me.txtISBNVon.TabIndex = 7
         '
         'txtISBNBis
@@ -123,16 +123,16 @@ Partial Class ArtikelStapelEingrenzung
         Me.txtISBNBis.MaxLength = 40
         Me.txtISBNBis.Name = "txtISBNBis"
         Me.txtISBNBis.Size = New System.Drawing.Size(198, 26)
-        Me.txtISBNBis.BelletraDataBoundProzentBox = False
-        Me.txtISBNBis.BelletraFormatEnabled = False
-        Me.txtISBNBis.BelletraFormatString = "#,##0.00"
-        Me.txtISBNBis.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Decimal
-        Me.txtISBNBis.BelletraOnFocusCursorOnTextEnd = False
-        Me.txtISBNBis.BelletraOnFocusTextSelected = False
-        Me.txtISBNBis.BelletraProzentAusgabeAktivieren = False
-        Me.txtISBNBis.BelletraProzentText = "0,00000"
-        Me.txtISBNBis.BelletraSetDefaultValue = True
-        Me.txtISBNBis.BelletraWinContextMenuEnabled = True
+        Me.txtISBNBis.EvrovanDataBoundProzentBox = False
+        Me.txtISBNBis.EvrovanFormatEnabled = False
+        Me.txtISBNBis.EvrovanFormatString = "#,##0.00"
+        Me.txtISBNBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.txtISBNBis.EvrovanOnFocusCursorOnTextEnd = False
+        Me.txtISBNBis.EvrovanOnFocusTextSelected = False
+        Me.txtISBNBis.EvrovanProzentAusgabeAktivieren = False
+        Me.txtISBNBis.EvrovanProzentText = "0,00000"
+        Me.txtISBNBis.EvrovanSetDefaultValue = True
+        Me.txtISBNBis.EvrovanWinContextMenuEnabled = True
         Me.txtISBNBis.TabIndex = 8
         '
         'cmbMatchcodeVon
@@ -147,11 +147,11 @@ Partial Class ArtikelStapelEingrenzung
         Me.cmbMatchcodeVon.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.cmbMatchcodeVon.Name = "cmbMatchcodeVon"
         Me.cmbMatchcodeVon.Size = New System.Drawing.Size(198, 28)
-        Me.cmbMatchcodeVon.BelletraJITAutoCompleteReloadOption = Nothing
-        Me.cmbMatchcodeVon.BelletraJITDataTable = Nothing
-        Me.cmbMatchcodeVon.BelletraJITOneClickClose = False
-        Me.cmbMatchcodeVon.BelletraJITSelectedText = ""
-        Me.cmbMatchcodeVon.BelletraJITSelectedValue = Nothing
+        Me.cmbMatchcodeVon.EvrovanJITAutoCompleteReloadOption = Nothing
+        Me.cmbMatchcodeVon.EvrovanJITDataTable = Nothing
+        Me.cmbMatchcodeVon.EvrovanJITOneClickClose = False
+        Me.cmbMatchcodeVon.EvrovanJITSelectedText = ""
+        Me.cmbMatchcodeVon.EvrovanJITSelectedValue = Nothing
         Me.cmbMatchcodeVon.TabIndex = 1
         '
         'cmbVerlagVon
@@ -166,11 +166,11 @@ Partial Class ArtikelStapelEingrenzung
         Me.cmbVerlagVon.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.cmbVerlagVon.Name = "cmbVerlagVon"
         Me.cmbVerlagVon.Size = New System.Drawing.Size(198, 28)
-        Me.cmbVerlagVon.BelletraJITAutoCompleteReloadOption = Nothing
-        Me.cmbVerlagVon.BelletraJITDataTable = Nothing
-        Me.cmbVerlagVon.BelletraJITOneClickClose = False
-        Me.cmbVerlagVon.BelletraJITSelectedText = ""
-        Me.cmbVerlagVon.BelletraJITSelectedValue = Nothing
+        Me.cmbVerlagVon.EvrovanJITAutoCompleteReloadOption = Nothing
+        Me.cmbVerlagVon.EvrovanJITDataTable = Nothing
+        Me.cmbVerlagVon.EvrovanJITOneClickClose = False
+        Me.cmbVerlagVon.EvrovanJITSelectedText = ""
+        Me.cmbVerlagVon.EvrovanJITSelectedValue = Nothing
         Me.cmbVerlagVon.TabIndex = 5
         '
         'cmbVerlagBis
@@ -185,11 +185,11 @@ Partial Class ArtikelStapelEingrenzung
         Me.cmbVerlagBis.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.cmbVerlagBis.Name = "cmbVerlagBis"
         Me.cmbVerlagBis.Size = New System.Drawing.Size(198, 28)
-        Me.cmbVerlagBis.BelletraJITAutoCompleteReloadOption = Nothing
-        Me.cmbVerlagBis.BelletraJITDataTable = Nothing
-        Me.cmbVerlagBis.BelletraJITOneClickClose = False
-        Me.cmbVerlagBis.BelletraJITSelectedText = ""
-        Me.cmbVerlagBis.BelletraJITSelectedValue = Nothing
+        Me.cmbVerlagBis.EvrovanJITAutoCompleteReloadOption = Nothing
+        Me.cmbVerlagBis.EvrovanJITDataTable = Nothing
+        Me.cmbVerlagBis.EvrovanJITOneClickClose = False
+        Me.cmbVerlagBis.EvrovanJITSelectedText = ""
+        Me.cmbVerlagBis.EvrovanJITSelectedValue = Nothing
         Me.cmbVerlagBis.TabIndex = 6
         '
         'cmbMatchcodeBis
@@ -204,11 +204,11 @@ Partial Class ArtikelStapelEingrenzung
         Me.cmbMatchcodeBis.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.cmbMatchcodeBis.Name = "cmbMatchcodeBis"
         Me.cmbMatchcodeBis.Size = New System.Drawing.Size(198, 28)
-        Me.cmbMatchcodeBis.BelletraJITAutoCompleteReloadOption = Nothing
-        Me.cmbMatchcodeBis.BelletraJITDataTable = Nothing
-        Me.cmbMatchcodeBis.BelletraJITOneClickClose = False
-        Me.cmbMatchcodeBis.BelletraJITSelectedText = ""
-        Me.cmbMatchcodeBis.BelletraJITSelectedValue = Nothing
+        Me.cmbMatchcodeBis.EvrovanJITAutoCompleteReloadOption = Nothing
+        Me.cmbMatchcodeBis.EvrovanJITDataTable = Nothing
+        Me.cmbMatchcodeBis.EvrovanJITOneClickClose = False
+        Me.cmbMatchcodeBis.EvrovanJITSelectedText = ""
+        Me.cmbMatchcodeBis.EvrovanJITSelectedValue = Nothing
         Me.cmbMatchcodeBis.TabIndex = 2
         '
         'cmbBezeichnungBis
@@ -223,11 +223,11 @@ Partial Class ArtikelStapelEingrenzung
         Me.cmbBezeichnungBis.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.cmbBezeichnungBis.Name = "cmbBezeichnungBis"
         Me.cmbBezeichnungBis.Size = New System.Drawing.Size(198, 28)
-        Me.cmbBezeichnungBis.BelletraJITAutoCompleteReloadOption = Nothing
-        Me.cmbBezeichnungBis.BelletraJITDataTable = Nothing
-        Me.cmbBezeichnungBis.BelletraJITOneClickClose = False
-        Me.cmbBezeichnungBis.BelletraJITSelectedText = ""
-        Me.cmbBezeichnungBis.BelletraJITSelectedValue = Nothing
+        Me.cmbBezeichnungBis.EvrovanJITAutoCompleteReloadOption = Nothing
+        Me.cmbBezeichnungBis.EvrovanJITDataTable = Nothing
+        Me.cmbBezeichnungBis.EvrovanJITOneClickClose = False
+        Me.cmbBezeichnungBis.EvrovanJITSelectedText = ""
+        Me.cmbBezeichnungBis.EvrovanJITSelectedValue = Nothing
         Me.cmbBezeichnungBis.TabIndex = 40
         Me.cmbBezeichnungBis.Visible = False
         '
@@ -243,11 +243,11 @@ Partial Class ArtikelStapelEingrenzung
         Me.cmbBezeichnungVon.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.cmbBezeichnungVon.Name = "cmbBezeichnungVon"
         Me.cmbBezeichnungVon.Size = New System.Drawing.Size(198, 28)
-        Me.cmbBezeichnungVon.BelletraJITAutoCompleteReloadOption = Nothing
-        Me.cmbBezeichnungVon.BelletraJITDataTable = Nothing
-        Me.cmbBezeichnungVon.BelletraJITOneClickClose = False
-        Me.cmbBezeichnungVon.BelletraJITSelectedText = ""
-        Me.cmbBezeichnungVon.BelletraJITSelectedValue = Nothing
+        Me.cmbBezeichnungVon.EvrovanJITAutoCompleteReloadOption = Nothing
+        Me.cmbBezeichnungVon.EvrovanJITDataTable = Nothing
+        Me.cmbBezeichnungVon.EvrovanJITOneClickClose = False
+        Me.cmbBezeichnungVon.EvrovanJITSelectedText = ""
+        Me.cmbBezeichnungVon.EvrovanJITSelectedValue = Nothing
         Me.cmbBezeichnungVon.TabIndex = 39
         Me.cmbBezeichnungVon.Visible = False
         '
@@ -295,9 +295,9 @@ Partial Class ArtikelStapelEingrenzung
         Me.Controls.Add(Me.Label2)
         Me.Margin = New System.Windows.Forms.Padding(9, 12, 9, 12)
         Me.Name = "ArtikelStapelEingrenzung"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
-        Me.BelletraFormTabWithEnterEnabled = True
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
+        Me.EvrovanFormTabWithEnterEnabled = True
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -308,14 +308,14 @@ Partial Class ArtikelStapelEingrenzung
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Label9 As System.Windows.Forms.Label
-    Friend WithEvents txtISBNVon As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents txtISBNBis As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents cmbMatchcodeVon As Belletra.Basis.Controls.BelletraComboBoxJustInTime
-    Friend WithEvents cmbVerlagVon As Belletra.Basis.Controls.BelletraComboBoxJustInTime
-    Friend WithEvents cmbVerlagBis As Belletra.Basis.Controls.BelletraComboBoxJustInTime
-    Friend WithEvents cmbMatchcodeBis As Belletra.Basis.Controls.BelletraComboBoxJustInTime
-    Friend WithEvents cmbBezeichnungBis As Belletra.Basis.Controls.BelletraComboBoxJustInTime
-    Friend WithEvents cmbBezeichnungVon As Belletra.Basis.Controls.BelletraComboBoxJustInTime
+    Friend WithEvents txtISBNVon As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents txtISBNBis As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents cmbMatchcodeVon As Quatero.Controls.EvrovanComboBoxJustInTime
+    Friend WithEvents cmbVerlagVon As Quatero.Controls.EvrovanComboBoxJustInTime
+    Friend WithEvents cmbVerlagBis As Quatero.Controls.EvrovanComboBoxJustInTime
+    Friend WithEvents cmbMatchcodeBis As Quatero.Controls.EvrovanComboBoxJustInTime
+    Friend WithEvents cmbBezeichnungBis As Quatero.Controls.EvrovanComboBoxJustInTime
+    Friend WithEvents cmbBezeichnungVon As Quatero.Controls.EvrovanComboBoxJustInTime
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
 End Class

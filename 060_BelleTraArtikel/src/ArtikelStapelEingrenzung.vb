@@ -1,9 +1,9 @@
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Controls
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Controls
+Imports Quatero.Basis.Datentypen
 
 Public Class ArtikelStapelEingrenzung
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
 #Region "Eigenschaften"
 
@@ -58,7 +58,7 @@ Public Class ArtikelStapelEingrenzung
         ' DISTINCT covers Artikelnummer too, so a matchcode shared by several articles appears
         ' once per article. On SQL Server, LEN ignores trailing blanks, so all-blank matchcodes
         ' are left out.
-        m_MatchcodeDataTable = Belletra.Basis.Datenbank.SQLConnect.GetData("SELECT DISTINCT Matchcode, Artikelnummer FROM Artikel WHERE LEN(Matchcode) > 0 " &
+        m_MatchcodeDataTable = Quatero.Basis.Datenbank.SQLConnect.GetData("SELECT DISTINCT Matchcode, Artikelnummer FROM Artikel WHERE LEN(Matchcode) > 0 " &
                                                                                 "ORDER BY Matchcode ", False)
         ' The drop-down is wider than the box by 65 + 90 + 25 = 180, so the 198-wide designer box
         ' opens a list 378 wide.
@@ -81,7 +81,7 @@ Public Class ArtikelStapelEingrenzung
     Private Sub LoadcmbBezeichnung()
         ' DATALENGTH counts trailing blanks, unlike LEN above, so all-blank descriptions are still
         ' listed.
-        m_BezeichnungDataTable = Belletra.Basis.Datenbank.SQLConnect.GetData("SELECT DISTINCT Bezeichnung, Artikelnummer FROM Artikel WHERE Datalength(Bezeichnung) > 0 " &
+        m_BezeichnungDataTable = Quatero.Basis.Datenbank.SQLConnect.GetData("SELECT DISTINCT Bezeichnung, Artikelnummer FROM Artikel WHERE Datalength(Bezeichnung) > 0 " &
                                                                                 "ORDER BY Bezeichnung ", False)
         cmbBezeichnungVon.DropDownWidth = cmbBezeichnungVon.Width + 65 + 90 + 25
         cmbBezeichnungVon.DisplayMember = "Bezeichnung"
@@ -98,11 +98,11 @@ Public Class ArtikelStapelEingrenzung
         cmbBezeichnungBis.LoadAutoCompleteCustomSource(m_BezeichnungDataTable, "Bezeichnung")
     End Sub
 
-    Private Sub cmbSuchname_BelletraDataGridViewJustInTimeComboCtl_Load(JITDataGridView As BelletraDataGridViewJustInTimeComboCtl) Handles cmbMatchcodeBis.BelletraDataGridViewJustInTimeComboCtl_Load, _
-                                                                                                           cmbMatchcodeVon.BelletraDataGridViewJustInTimeComboCtl_Load
+    Private Sub cmbSuchname_BelletraDataGridViewJustInTimeComboCtl_Load(JITDataGridView As EvrovanDataGridViewJustInTimeComboCtl) Handles cmbMatchcodeBis.EvrovanDataGridViewJustInTimeComboCtl_Load, _
+                                                                                                           cmbMatchcodeVon.EvrovanDataGridViewJustInTimeComboCtl_Load
         ' Without a loaded table the grid is left without a data source instead of failing.
         If m_MatchcodeDataTable Is Nothing Then Exit Sub
-        JITDataGridView.DataSourceJITDataTable = New BelletraDataGridViewJustInTime.DataSourceJustInTimeDataTable(m_MatchcodeDataTable)
+        JITDataGridView.DataSourceJITDataTable = New EvrovanDataGridViewJustInTime.DataSourceJustInTimeDataTable(m_MatchcodeDataTable)
 
         ' Both matchcode combos size the column from cmbMatchcodeVon, which works because both
         ' combos are 198 wide.
@@ -112,7 +112,7 @@ Public Class ArtikelStapelEingrenzung
     End Sub
 
     Private Sub LoadcmbVerlag()
-        m_VerlagDataTable = Belletra.Basis.Datenbank.SQLConnect.GetData("SELECT DISTINCT Verlag, Artikelnummer FROM Artikel WHERE Verlag IS NOT NULL AND Verlag <> '' " &
+        m_VerlagDataTable = Quatero.Basis.Datenbank.SQLConnect.GetData("SELECT DISTINCT Verlag, Artikelnummer FROM Artikel WHERE Verlag IS NOT NULL AND Verlag <> '' " &
                                                                                 "ORDER BY Verlag ", False)
         ' Items and the custom source are cleared first so a repeated load does not append to the
         ' previous lists.
@@ -139,10 +139,10 @@ Public Class ArtikelStapelEingrenzung
         cmbVerlagBis.LoadAutoCompleteCustomSource(m_VerlagDataTable, "Verlag")
     End Sub
 
-    Private Sub cmbNummer_BelletraDataGridViewJustInTimeComboCtl_Load(JITDataGridView As BelletraDataGridViewJustInTimeComboCtl) Handles cmbVerlagVon.BelletraDataGridViewJustInTimeComboCtl_Load, _
-                                                                                                             cmbVerlagBis.BelletraDataGridViewJustInTimeComboCtl_Load
+    Private Sub cmbNummer_BelletraDataGridViewJustInTimeComboCtl_Load(JITDataGridView As EvrovanDataGridViewJustInTimeComboCtl) Handles cmbVerlagVon.EvrovanDataGridViewJustInTimeComboCtl_Load, _
+                                                                                                             cmbVerlagBis.EvrovanDataGridViewJustInTimeComboCtl_Load
         If m_VerlagDataTable Is Nothing Then Exit Sub
-        JITDataGridView.DataSourceJITDataTable = New BelletraDataGridViewJustInTime.DataSourceJustInTimeDataTable(m_VerlagDataTable)
+        JITDataGridView.DataSourceJITDataTable = New EvrovanDataGridViewJustInTime.DataSourceJustInTimeDataTable(m_VerlagDataTable)
 
         JITDataGridView.Columns("Artikelnummer").Width = 90
         JITDataGridView.Columns("Verlag").Width = cmbVerlagVon.Width
@@ -158,11 +158,11 @@ Public Class ArtikelStapelEingrenzung
     ''' Must run after the Load calls, because the raised handlers read the tables those calls fill.
     ''' </summary>
     Private Sub reloadcombos()
-        cmbMatchcodeVon.Raise_BelletraDataGridViewJustInTimeComboCtl_Load()
-        cmbMatchcodeBis.Raise_BelletraDataGridViewJustInTimeComboCtl_Load()
+        cmbMatchcodeVon.Raise_EvrovanDataGridViewJustInTimeComboCtl_Load()
+        cmbMatchcodeBis.Raise_EvrovanDataGridViewJustInTimeComboCtl_Load()
 
-        cmbVerlagVon.Raise_BelletraDataGridViewJustInTimeComboCtl_Load()
-        cmbVerlagBis.Raise_BelletraDataGridViewJustInTimeComboCtl_Load()
+        cmbVerlagVon.Raise_EvrovanDataGridViewJustInTimeComboCtl_Load()
+        cmbVerlagBis.Raise_EvrovanDataGridViewJustInTimeComboCtl_Load()
     End Sub
 
 #End Region

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelStapelListen
-    Inherits Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -23,10 +23,10 @@ Partial Class ArtikelStapelListen
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ArtikelStapelListen))
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.cmdEdit = New System.Windows.Forms.Button()
-        Me.cmbListen = New Belletra.Basis.Controls.BelletraComboBox()
+        Me.cmbListen = New Quatero.Controls.EvrovanComboBox()
         Me.chkWiedervorlage = New System.Windows.Forms.CheckBox()
-        Me.btnVorschau = New Belletra.Basis.Controls.BelletraButton()
-        Me.btnDrucken = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnVorschau = New Quatero.Controls.EvrovanButton()
+        Me.btnDrucken = New Quatero.Controls.EvrovanButton()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.GroupBox1.SuspendLayout()
@@ -112,9 +112,9 @@ Partial Class ArtikelStapelListen
         Me.btnVorschau.Belletra_BorderRadius = 0
         Me.btnVorschau.Belletra_BorderSize = 1
         Me.btnVorschau.Belletra_UseCustomFlatDesign = False
-        Me.btnVorschau.BelletraButtonSize = Basis.Controls.BelletraButton.BelletraButtonSizeOption.normal
-        Me.btnVorschau.BelletraClickOnEnter = False
-        Me.btnVorschau.BelletraImageKey = "Vorschau"
+        Me.btnVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnVorschau.EvrovanClickOnEnter = False
+        Me.btnVorschau.EvrovanImageKey = "Vorschau"
         '
         'btnDrucken
         '
@@ -140,9 +140,9 @@ Partial Class ArtikelStapelListen
         Me.btnDrucken.Belletra_BorderRadius = 0
         Me.btnDrucken.Belletra_BorderSize = 1
         Me.btnDrucken.Belletra_UseCustomFlatDesign = False
-        Me.btnDrucken.BelletraButtonSize = Basis.Controls.BelletraButton.BelletraButtonSizeOption.normal
-        Me.btnDrucken.BelletraClickOnEnter = False
-        Me.btnDrucken.BelletraImageKey = "Drucken"
+        Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnDrucken.EvrovanClickOnEnter = False
+        Me.btnDrucken.EvrovanImageKey = "Drucken"
         '
         'Label1
         '
@@ -160,20 +160,20 @@ Partial Class ArtikelStapelListen
         Me.ClientSize = New System.Drawing.Size(747, 111)
         Me.Controls.Add(Me.GroupBox1)
         Me.Name = "ArtikelStapelListen"
-        Me.BelletraFormAutoBackColorEnabled = False
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormAutoBackColorEnabled = False
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.ResumeLayout(False)
 
     End Sub
     Friend WithEvents GroupBox1 As GroupBox
-    Friend WithEvents btnVorschau As Basis.Controls.BelletraButton
-    Friend WithEvents btnDrucken As Basis.Controls.BelletraButton
+    Friend WithEvents btnVorschau As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnDrucken As Quatero.Controls.EvrovanButton
     Friend WithEvents Label1 As Label
     Friend WithEvents chkWiedervorlage As CheckBox
-    Friend WithEvents cmbListen As Basis.Controls.BelletraComboBox
+    Friend WithEvents cmbListen As Quatero.Controls.EvrovanComboBox
     Friend WithEvents cmdEdit As Button
     Friend WithEvents ToolTip1 As ToolTip
 End Class

@@ -1,4 +1,4 @@
-Imports Belletra.Basis.Datentypen.UtilInt
+Imports Quatero.Basis.Datentypen.UtilInt
 Imports lorreZo
 
 Public Class ArtikelStapelListen

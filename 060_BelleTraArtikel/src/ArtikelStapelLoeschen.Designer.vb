@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelStapelLoeschen
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -22,7 +22,7 @@ Partial Class ArtikelStapelLoeschen
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ArtikelStapelLoeschen))
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.btnLöschen = New Belletra.Basis.Controls.BelletraButton()
+        Me.btnLöschen = New Quatero.Controls.EvrovanButton()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
@@ -64,9 +64,9 @@ Partial Class ArtikelStapelLoeschen
         Me.btnLöschen.Belletra_BorderRadius = 0
         Me.btnLöschen.Belletra_BorderSize = 1
         Me.btnLöschen.Belletra_UseCustomFlatDesign = False
-        Me.btnLöschen.BelletraButtonSize = Belletra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.Standard
-        Me.btnLöschen.BelletraClickOnEnter = False
-        Me.btnLöschen.BelletraImageKey = "Minus"
+        Me.btnLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
+        Me.btnLöschen.EvrovanClickOnEnter = False
+        Me.btnLöschen.EvrovanImageKey = "Minus"
         '
         'ArtikelStapelLoeschen
         '
@@ -75,15 +75,15 @@ Partial Class ArtikelStapelLoeschen
         Me.ClientSize = New System.Drawing.Size(556, 111)
         Me.Controls.Add(Me.GroupBox1)
         Me.Name = "ArtikelStapelLoeschen"
-        Me.BelletraFormAutoBackColorEnabled = False
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormAutoBackColorEnabled = False
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.GroupBox1.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub
 
     Friend WithEvents GroupBox1 As GroupBox
-    Friend WithEvents btnLöschen As Belletra.Basis.Controls.BelletraButton
+    Friend WithEvents btnLöschen As Quatero.Controls.EvrovanButton
     Friend WithEvents ToolTip1 As ToolTip
 End Class

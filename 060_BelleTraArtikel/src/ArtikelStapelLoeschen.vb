@@ -1,9 +1,9 @@
 Imports System.Windows.Forms
-Imports Belletra.Basis
+Imports Quatero.Basis
 Imports Belletra.Basis.Daten
 Imports Belletra.Basis.Variables
-Imports Belletra.Basis.Forms
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Forms
+Imports Quatero.Basis.Datentypen
 Imports BelleTra.Artikel.Allgemein
 Imports BelleTra.Artikel.Allgemein.ArtikelConnect
 
@@ -56,7 +56,7 @@ Public Class ArtikelStapelLoeschen
                 msg += l.ArtikelToDelete.ArtikelIdent & " wurde nicht gelöscht. " & l.ReturnText & vbCrLf + vbCrLf
             Next
             If liDel.Count > 0 Then
-                BelletraTextZoomBox.Show(msg, "Folgende Artikel wurden nicht gelöscht", True)
+                EvrovanTextZoomBox.Show(msg, "Folgende Artikel wurden nicht gelöscht", True)
             End If
 
             ProgLog.Anlegen(Logging.LibrasModul.KNT, "Stapellöschen", Logging.Wichtigkeit.Mittel)

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelVKKalkulieren
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -29,15 +29,15 @@ Partial Class ArtikelVKKalkulieren
         Me.EKAlt = New System.Windows.Forms.TextBox()
         Me.VKAlt = New System.Windows.Forms.TextBox()
         Me.SpanneAlt = New System.Windows.Forms.TextBox()
-        Me.SpanneNeu = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.VKNeu = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.EKNeu = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.SpanneNeu = New Quatero.Controls.EvrovanTextBox()
+        Me.VKNeu = New Quatero.Controls.EvrovanTextBox()
+        Me.EKNeu = New Quatero.Controls.EvrovanTextBox()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.cmdZurück = New System.Windows.Forms.Button()
         Me.cmdOK = New System.Windows.Forms.Button()
         Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
-        Me.ProzAufschlagNeu = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.ProzAufschlagNeu = New Quatero.Controls.EvrovanTextBox()
         Me.ProzAufschlagAlt = New System.Windows.Forms.TextBox()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.SuspendLayout()
@@ -107,16 +107,16 @@ Partial Class ArtikelVKKalkulieren
         Me.SpanneNeu.Size = New System.Drawing.Size(58, 20)
         Me.SpanneNeu.TabIndex = 9
         Me.SpanneNeu.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.SpanneNeu.BelletraDataBoundProzentBox = False
-        Me.SpanneNeu.BelletraFormatEnabled = False
-        Me.SpanneNeu.BelletraFormatString = "#,##0.00"
-        Me.SpanneNeu.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Dezimalzahl
-        Me.SpanneNeu.BelletraOnFocusCursorOnTextEnd = False
-        Me.SpanneNeu.BelletraOnFocusTextSelected = False
-        Me.SpanneNeu.BelletraProzentAusgabeAktivieren = False
-        Me.SpanneNeu.BelletraProzentText = "0,00000"
-        Me.SpanneNeu.BelletraSetDefaultValue = True
-        Me.SpanneNeu.BelletraWinContextMenuEnabled = True
+        Me.SpanneNeu.EvrovanDataBoundProzentBox = False
+        Me.SpanneNeu.EvrovanFormatEnabled = False
+        Me.SpanneNeu.EvrovanFormatString = "#,##0.00"
+        Me.SpanneNeu.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.SpanneNeu.EvrovanOnFocusCursorOnTextEnd = False
+        Me.SpanneNeu.EvrovanOnFocusTextSelected = False
+        Me.SpanneNeu.EvrovanProzentAusgabeAktivieren = False
+        Me.SpanneNeu.EvrovanProzentText = "0,00000"
+        Me.SpanneNeu.EvrovanSetDefaultValue = True
+        Me.SpanneNeu.EvrovanWinContextMenuEnabled = True
         '
         'VKNeu
         '
@@ -125,16 +125,16 @@ Partial Class ArtikelVKKalkulieren
         Me.VKNeu.Size = New System.Drawing.Size(58, 20)
         Me.VKNeu.TabIndex = 8
         Me.VKNeu.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.VKNeu.BelletraDataBoundProzentBox = False
-        Me.VKNeu.BelletraFormatEnabled = False
-        Me.VKNeu.BelletraFormatString = "#,##0.00"
-        Me.VKNeu.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Dezimalzahl
-        Me.VKNeu.BelletraOnFocusCursorOnTextEnd = False
-        Me.VKNeu.BelletraOnFocusTextSelected = False
-        Me.VKNeu.BelletraProzentAusgabeAktivieren = False
-        Me.VKNeu.BelletraProzentText = "0,00000"
-        Me.VKNeu.BelletraSetDefaultValue = True
-        Me.VKNeu.BelletraWinContextMenuEnabled = True
+        Me.VKNeu.EvrovanDataBoundProzentBox = False
+        Me.VKNeu.EvrovanFormatEnabled = False
+        Me.VKNeu.EvrovanFormatString = "#,##0.00"
+        Me.VKNeu.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.VKNeu.EvrovanOnFocusCursorOnTextEnd = False
+        Me.VKNeu.EvrovanOnFocusTextSelected = False
+        Me.VKNeu.EvrovanProzentAusgabeAktivieren = False
+        Me.VKNeu.EvrovanProzentText = "0,00000"
+        Me.VKNeu.EvrovanSetDefaultValue = True
+        Me.VKNeu.EvrovanWinContextMenuEnabled = True
         '
         'EKNeu
         '
@@ -143,16 +143,16 @@ Partial Class ArtikelVKKalkulieren
         Me.EKNeu.Size = New System.Drawing.Size(58, 20)
         Me.EKNeu.TabIndex = 7
         Me.EKNeu.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.EKNeu.BelletraDataBoundProzentBox = False
-        Me.EKNeu.BelletraFormatEnabled = False
-        Me.EKNeu.BelletraFormatString = "#,##0.00"
-        Me.EKNeu.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Dezimalzahl
-        Me.EKNeu.BelletraOnFocusCursorOnTextEnd = False
-        Me.EKNeu.BelletraOnFocusTextSelected = True
-        Me.EKNeu.BelletraProzentAusgabeAktivieren = False
-        Me.EKNeu.BelletraProzentText = "0,00000"
-        Me.EKNeu.BelletraSetDefaultValue = True
-        Me.EKNeu.BelletraWinContextMenuEnabled = True
+        Me.EKNeu.EvrovanDataBoundProzentBox = False
+        Me.EKNeu.EvrovanFormatEnabled = False
+        Me.EKNeu.EvrovanFormatString = "#,##0.00"
+        Me.EKNeu.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.EKNeu.EvrovanOnFocusCursorOnTextEnd = False
+        Me.EKNeu.EvrovanOnFocusTextSelected = True
+        Me.EKNeu.EvrovanProzentAusgabeAktivieren = False
+        Me.EKNeu.EvrovanProzentText = "0,00000"
+        Me.EKNeu.EvrovanSetDefaultValue = True
+        Me.EKNeu.EvrovanWinContextMenuEnabled = True
         '
         'Label4
         '
@@ -211,16 +211,16 @@ Partial Class ArtikelVKKalkulieren
         Me.ProzAufschlagNeu.Size = New System.Drawing.Size(58, 20)
         Me.ProzAufschlagNeu.TabIndex = 16
         Me.ProzAufschlagNeu.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.ProzAufschlagNeu.BelletraDataBoundProzentBox = False
-        Me.ProzAufschlagNeu.BelletraFormatEnabled = False
-        Me.ProzAufschlagNeu.BelletraFormatString = "#,##0.00"
-        Me.ProzAufschlagNeu.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Dezimalzahl
-        Me.ProzAufschlagNeu.BelletraOnFocusCursorOnTextEnd = False
-        Me.ProzAufschlagNeu.BelletraOnFocusTextSelected = False
-        Me.ProzAufschlagNeu.BelletraProzentAusgabeAktivieren = False
-        Me.ProzAufschlagNeu.BelletraProzentText = "0,00000"
-        Me.ProzAufschlagNeu.BelletraSetDefaultValue = True
-        Me.ProzAufschlagNeu.BelletraWinContextMenuEnabled = True
+        Me.ProzAufschlagNeu.EvrovanDataBoundProzentBox = False
+        Me.ProzAufschlagNeu.EvrovanFormatEnabled = False
+        Me.ProzAufschlagNeu.EvrovanFormatString = "#,##0.00"
+        Me.ProzAufschlagNeu.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.ProzAufschlagNeu.EvrovanOnFocusCursorOnTextEnd = False
+        Me.ProzAufschlagNeu.EvrovanOnFocusTextSelected = False
+        Me.ProzAufschlagNeu.EvrovanProzentAusgabeAktivieren = False
+        Me.ProzAufschlagNeu.EvrovanProzentText = "0,00000"
+        Me.ProzAufschlagNeu.EvrovanSetDefaultValue = True
+        Me.ProzAufschlagNeu.EvrovanWinContextMenuEnabled = True
         '
         'ProzAufschlagAlt
         '
@@ -266,8 +266,8 @@ Partial Class ArtikelVKKalkulieren
         Me.Name = "ArtikelVKKalkulieren"
         Me.Text = "Artikel VK Kalkulieren"
         Me.TopMost = True
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -278,15 +278,15 @@ Partial Class ArtikelVKKalkulieren
     Friend WithEvents EKAlt As System.Windows.Forms.TextBox
     Friend WithEvents VKAlt As System.Windows.Forms.TextBox
     Friend WithEvents SpanneAlt As System.Windows.Forms.TextBox
-    Friend WithEvents SpanneNeu As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents VKNeu As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents EKNeu As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents SpanneNeu As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents VKNeu As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents EKNeu As Quatero.Controls.EvrovanTextBox
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents cmdZurück As System.Windows.Forms.Button
     Friend WithEvents cmdOK As System.Windows.Forms.Button
     Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
-    Friend WithEvents ProzAufschlagNeu As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents ProzAufschlagNeu As Quatero.Controls.EvrovanTextBox
     Friend WithEvents ProzAufschlagAlt As System.Windows.Forms.TextBox
     Friend WithEvents Label6 As System.Windows.Forms.Label
 End Class

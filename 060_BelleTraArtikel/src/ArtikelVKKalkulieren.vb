@@ -1,4 +1,4 @@
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 
 Public Class ArtikelVKKalkulieren
 

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelVKKalkulierenNonBook
-    Inherits Belletra.Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -24,9 +24,9 @@ Partial Class ArtikelVKKalkulierenNonBook
     Private Sub InitializeComponent()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.SpanneNeu = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.VKNeu = New Belletra.Basis.Controls.BelletraTextBox()
-        Me.EKNeu = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.SpanneNeu = New Quatero.Controls.EvrovanTextBox()
+        Me.VKNeu = New Quatero.Controls.EvrovanTextBox()
+        Me.EKNeu = New Quatero.Controls.EvrovanTextBox()
         Me.SpanneAlt = New System.Windows.Forms.TextBox()
         Me.VKAlt = New System.Windows.Forms.TextBox()
         Me.EKAlt = New System.Windows.Forms.TextBox()
@@ -35,11 +35,11 @@ Partial Class ArtikelVKKalkulierenNonBook
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.Label7 = New System.Windows.Forms.Label()
-        Me.ListenEKNeu = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.ListenEKNeu = New Quatero.Controls.EvrovanTextBox()
         Me.ListenEKAlt = New System.Windows.Forms.TextBox()
-        Me.ListenRabattNeu = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.ListenRabattNeu = New Quatero.Controls.EvrovanTextBox()
         Me.ListenRabattAlt = New System.Windows.Forms.TextBox()
-        Me.AufschlagNeu = New Belletra.Basis.Controls.BelletraTextBox()
+        Me.AufschlagNeu = New Quatero.Controls.EvrovanTextBox()
         Me.AufschlagAlt = New System.Windows.Forms.TextBox()
         Me.Label8 = New System.Windows.Forms.Label()
         Me.cmdOK = New System.Windows.Forms.Button()
@@ -71,16 +71,16 @@ Partial Class ArtikelVKKalkulierenNonBook
         Me.SpanneNeu.Size = New System.Drawing.Size(58, 20)
         Me.SpanneNeu.TabIndex = 5
         Me.SpanneNeu.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.SpanneNeu.BelletraDataBoundProzentBox = False
-        Me.SpanneNeu.BelletraFormatEnabled = False
-        Me.SpanneNeu.BelletraFormatString = "#,##0.00"
-        Me.SpanneNeu.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.IsDouble
-        Me.SpanneNeu.BelletraOnFocusCursorOnTextEnd = False
-        Me.SpanneNeu.BelletraOnFocusTextSelected = False
-        Me.SpanneNeu.BelletraProzentAusgabeAktivieren = False
-        Me.SpanneNeu.BelletraProzentText = "0,00000"
-        Me.SpanneNeu.BelletraSetDefaultValue = True
-        Me.SpanneNeu.BelletraWinContextMenuEnabled = True
+        Me.SpanneNeu.EvrovanDataBoundProzentBox = False
+        Me.SpanneNeu.EvrovanFormatEnabled = False
+        Me.SpanneNeu.EvrovanFormatString = "#,##0.00"
+        Me.SpanneNeu.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.SpanneNeu.EvrovanOnFocusCursorOnTextEnd = False
+        Me.SpanneNeu.EvrovanOnFocusTextSelected = False
+        Me.SpanneNeu.EvrovanProzentAusgabeAktivieren = False
+        Me.SpanneNeu.EvrovanProzentText = "0,00000"
+        Me.SpanneNeu.EvrovanSetDefaultValue = True
+        Me.SpanneNeu.EvrovanWinContextMenuEnabled = True
         '
         'VKNeu
         '
@@ -89,16 +89,16 @@ Partial Class ArtikelVKKalkulierenNonBook
         Me.VKNeu.Size = New System.Drawing.Size(58, 20)
         Me.VKNeu.TabIndex = 4
         Me.VKNeu.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.VKNeu.BelletraDataBoundProzentBox = False
-        Me.VKNeu.BelletraFormatEnabled = False
-        Me.VKNeu.BelletraFormatString = "#,##0.00"
-        Me.VKNeu.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.IsDouble
-        Me.VKNeu.BelletraOnFocusCursorOnTextEnd = False
-        Me.VKNeu.BelletraOnFocusTextSelected = False
-        Me.VKNeu.BelletraProzentAusgabeAktivieren = False
-        Me.VKNeu.BelletraProzentText = "0,00000"
-        Me.VKNeu.BelletraSetDefaultValue = True
-        Me.VKNeu.BelletraWinContextMenuEnabled = True
+        Me.VKNeu.EvrovanDataBoundProzentBox = False
+        Me.VKNeu.EvrovanFormatEnabled = False
+        Me.VKNeu.EvrovanFormatString = "#,##0.00"
+        Me.VKNeu.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.VKNeu.EvrovanOnFocusCursorOnTextEnd = False
+        Me.VKNeu.EvrovanOnFocusTextSelected = False
+        Me.VKNeu.EvrovanProzentAusgabeAktivieren = False
+        Me.VKNeu.EvrovanProzentText = "0,00000"
+        Me.VKNeu.EvrovanSetDefaultValue = True
+        Me.VKNeu.EvrovanWinContextMenuEnabled = True
         '
         'EKNeu
         '
@@ -107,16 +107,16 @@ Partial Class ArtikelVKKalkulierenNonBook
         Me.EKNeu.Size = New System.Drawing.Size(58, 20)
         Me.EKNeu.TabIndex = 2
         Me.EKNeu.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.EKNeu.BelletraDataBoundProzentBox = False
-        Me.EKNeu.BelletraFormatEnabled = False
-        Me.EKNeu.BelletraFormatString = "#,##0.00"
-        Me.EKNeu.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.IsDouble
-        Me.EKNeu.BelletraOnFocusCursorOnTextEnd = False
-        Me.EKNeu.BelletraOnFocusTextSelected = True
-        Me.EKNeu.BelletraProzentAusgabeAktivieren = False
-        Me.EKNeu.BelletraProzentText = "0,00000"
-        Me.EKNeu.BelletraSetDefaultValue = True
-        Me.EKNeu.BelletraWinContextMenuEnabled = True
+        Me.EKNeu.EvrovanDataBoundProzentBox = False
+        Me.EKNeu.EvrovanFormatEnabled = False
+        Me.EKNeu.EvrovanFormatString = "#,##0.00"
+        Me.EKNeu.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.EKNeu.EvrovanOnFocusCursorOnTextEnd = False
+        Me.EKNeu.EvrovanOnFocusTextSelected = True
+        Me.EKNeu.EvrovanProzentAusgabeAktivieren = False
+        Me.EKNeu.EvrovanProzentText = "0,00000"
+        Me.EKNeu.EvrovanSetDefaultValue = True
+        Me.EKNeu.EvrovanWinContextMenuEnabled = True
         '
         'SpanneAlt
         '
@@ -201,16 +201,16 @@ Partial Class ArtikelVKKalkulierenNonBook
         Me.ListenEKNeu.Size = New System.Drawing.Size(58, 20)
         Me.ListenEKNeu.TabIndex = 0
         Me.ListenEKNeu.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.ListenEKNeu.BelletraDataBoundProzentBox = False
-        Me.ListenEKNeu.BelletraFormatEnabled = False
-        Me.ListenEKNeu.BelletraFormatString = "#,##0.00"
-        Me.ListenEKNeu.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.IsDouble
-        Me.ListenEKNeu.BelletraOnFocusCursorOnTextEnd = False
-        Me.ListenEKNeu.BelletraOnFocusTextSelected = True
-        Me.ListenEKNeu.BelletraProzentAusgabeAktivieren = False
-        Me.ListenEKNeu.BelletraProzentText = "0,00000"
-        Me.ListenEKNeu.BelletraSetDefaultValue = True
-        Me.ListenEKNeu.BelletraWinContextMenuEnabled = True
+        Me.ListenEKNeu.EvrovanDataBoundProzentBox = False
+        Me.ListenEKNeu.EvrovanFormatEnabled = False
+        Me.ListenEKNeu.EvrovanFormatString = "#,##0.00"
+        Me.ListenEKNeu.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.ListenEKNeu.EvrovanOnFocusCursorOnTextEnd = False
+        Me.ListenEKNeu.EvrovanOnFocusTextSelected = True
+        Me.ListenEKNeu.EvrovanProzentAusgabeAktivieren = False
+        Me.ListenEKNeu.EvrovanProzentText = "0,00000"
+        Me.ListenEKNeu.EvrovanSetDefaultValue = True
+        Me.ListenEKNeu.EvrovanWinContextMenuEnabled = True
         '
         'ListenEKAlt
         '
@@ -229,16 +229,16 @@ Partial Class ArtikelVKKalkulierenNonBook
         Me.ListenRabattNeu.Size = New System.Drawing.Size(58, 20)
         Me.ListenRabattNeu.TabIndex = 1
         Me.ListenRabattNeu.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.ListenRabattNeu.BelletraDataBoundProzentBox = False
-        Me.ListenRabattNeu.BelletraFormatEnabled = False
-        Me.ListenRabattNeu.BelletraFormatString = "#,##0.00"
-        Me.ListenRabattNeu.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.IsDouble
-        Me.ListenRabattNeu.BelletraOnFocusCursorOnTextEnd = False
-        Me.ListenRabattNeu.BelletraOnFocusTextSelected = True
-        Me.ListenRabattNeu.BelletraProzentAusgabeAktivieren = False
-        Me.ListenRabattNeu.BelletraProzentText = "0,00000"
-        Me.ListenRabattNeu.BelletraSetDefaultValue = True
-        Me.ListenRabattNeu.BelletraWinContextMenuEnabled = True
+        Me.ListenRabattNeu.EvrovanDataBoundProzentBox = False
+        Me.ListenRabattNeu.EvrovanFormatEnabled = False
+        Me.ListenRabattNeu.EvrovanFormatString = "#,##0.00"
+        Me.ListenRabattNeu.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.ListenRabattNeu.EvrovanOnFocusCursorOnTextEnd = False
+        Me.ListenRabattNeu.EvrovanOnFocusTextSelected = True
+        Me.ListenRabattNeu.EvrovanProzentAusgabeAktivieren = False
+        Me.ListenRabattNeu.EvrovanProzentText = "0,00000"
+        Me.ListenRabattNeu.EvrovanSetDefaultValue = True
+        Me.ListenRabattNeu.EvrovanWinContextMenuEnabled = True
         '
         'ListenRabattAlt
         '
@@ -257,16 +257,16 @@ Partial Class ArtikelVKKalkulierenNonBook
         Me.AufschlagNeu.Size = New System.Drawing.Size(58, 20)
         Me.AufschlagNeu.TabIndex = 3
         Me.AufschlagNeu.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.AufschlagNeu.BelletraDataBoundProzentBox = False
-        Me.AufschlagNeu.BelletraFormatEnabled = False
-        Me.AufschlagNeu.BelletraFormatString = "#,##0.00"
-        Me.AufschlagNeu.BelletraFormatValueTyp = Belletra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.IsDouble
-        Me.AufschlagNeu.BelletraOnFocusCursorOnTextEnd = False
-        Me.AufschlagNeu.BelletraOnFocusTextSelected = True
-        Me.AufschlagNeu.BelletraProzentAusgabeAktivieren = False
-        Me.AufschlagNeu.BelletraProzentText = "0,00000"
-        Me.AufschlagNeu.BelletraSetDefaultValue = True
-        Me.AufschlagNeu.BelletraWinContextMenuEnabled = True
+        Me.AufschlagNeu.EvrovanDataBoundProzentBox = False
+        Me.AufschlagNeu.EvrovanFormatEnabled = False
+        Me.AufschlagNeu.EvrovanFormatString = "#,##0.00"
+        Me.AufschlagNeu.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.AufschlagNeu.EvrovanOnFocusCursorOnTextEnd = False
+        Me.AufschlagNeu.EvrovanOnFocusTextSelected = True
+        Me.AufschlagNeu.EvrovanProzentAusgabeAktivieren = False
+        Me.AufschlagNeu.EvrovanProzentText = "0,00000"
+        Me.AufschlagNeu.EvrovanSetDefaultValue = True
+        Me.AufschlagNeu.EvrovanWinContextMenuEnabled = True
         '
         'AufschlagAlt
         '
@@ -343,17 +343,17 @@ Partial Class ArtikelVKKalkulierenNonBook
         Me.Name = "ArtikelVKKalkulierenNonBook"
         Me.Text = "Artikel VK Kalkulieren"
         Me.TopMost = True
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents SpanneNeu As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents VKNeu As Belletra.Basis.Controls.BelletraTextBox
-    Friend WithEvents EKNeu As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents SpanneNeu As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents VKNeu As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents EKNeu As Quatero.Controls.EvrovanTextBox
     Friend WithEvents SpanneAlt As System.Windows.Forms.TextBox
     Friend WithEvents VKAlt As System.Windows.Forms.TextBox
     Friend WithEvents EKAlt As System.Windows.Forms.TextBox
@@ -362,11 +362,11 @@ Partial Class ArtikelVKKalkulierenNonBook
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
-    Friend WithEvents ListenEKNeu As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents ListenEKNeu As Quatero.Controls.EvrovanTextBox
     Friend WithEvents ListenEKAlt As System.Windows.Forms.TextBox
-    Friend WithEvents ListenRabattNeu As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents ListenRabattNeu As Quatero.Controls.EvrovanTextBox
     Friend WithEvents ListenRabattAlt As System.Windows.Forms.TextBox
-    Friend WithEvents AufschlagNeu As Belletra.Basis.Controls.BelletraTextBox
+    Friend WithEvents AufschlagNeu As Quatero.Controls.EvrovanTextBox
     Friend WithEvents AufschlagAlt As System.Windows.Forms.TextBox
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents cmdOK As System.Windows.Forms.Button

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ArtikelWichtigeVerlageEintragen
-    Inherits Basis.Forms.BelletraForm
+    Inherits Quatero.Basis.Forms.EvrovanForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -23,18 +23,18 @@ Partial Class ArtikelWichtigeVerlageEintragen
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ArtikelWichtigeVerlageEintragen))
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.bsWVerlage = New System.Windows.Forms.BindingSource(Me.components)
-        Me.grdVerlage = New Belletra.Basis.Controls.BelletraDataGridView()
+        Me.grdVerlage = New Quatero.Controls.EvrovanDataGridView()
         Me.clmPraefix = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clmBezeichnung = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clmID = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.bNavWVerlage = New Belletra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.bNavWVerlage = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel()
         Me.txtAddISBNPraefix = New System.Windows.Forms.ToolStripTextBox()
-        Me.BelletraSmallToolStripButton1 = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
+        Me.BelletraSmallToolStripButton1 = New Quatero.Controls.EvrovanSmallToolStripButton()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
-        Me.BindingNavigatorDeleteItem = New Belletra.Basis.Controls.BelletraSmallToolStripButton()
+        Me.BindingNavigatorDeleteItem = New Quatero.Controls.EvrovanSmallToolStripButton()
         Me.TextBox1 = New System.Windows.Forms.TextBox()
         CType(Me.bsWVerlage, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.grdVerlage, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -63,12 +63,12 @@ Partial Class ArtikelWichtigeVerlageEintragen
         Me.grdVerlage.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.grdVerlage.Size = New System.Drawing.Size(501, 218)
         Me.grdVerlage.TabIndex = 55
-        Me.grdVerlage.BelletraDGVColsNotInvisible = Nothing
-        Me.grdVerlage.BelletraDGVEditColumns = Nothing
-        Me.grdVerlage.BelletraDGVRegistryKey = "ArtikelWichtigeVerlage_grdPraefix"
-        Me.grdVerlage.BelletraDGVSaveOption = Belletra.Basis.Controls.BelletraDataGridViewSaveOption.Breite
-        Me.grdVerlage.BelletraDGVShowColumnsMenue = False
-        Me.grdVerlage.BelletraEnableSystemContextMenu = False
+        Me.grdVerlage.EvrovanDGVColsNotInvisible = Nothing
+        Me.grdVerlage.EvrovanDGVEditColumns = Nothing
+        Me.grdVerlage.EvrovanDGVRegistryKey = "ArtikelWichtigeVerlage_grdPraefix"
+        Me.grdVerlage.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidth
+        Me.grdVerlage.EvrovanDGVShowColumnsMenue = False
+        Me.grdVerlage.EvrovanEnableSystemContextMenu = False
         '
         'clmPraefix
         '
@@ -148,7 +148,7 @@ Partial Class ArtikelWichtigeVerlageEintragen
         Me.BelletraSmallToolStripButton1.Size = New System.Drawing.Size(23, 22)
         Me.BelletraSmallToolStripButton1.Text = "BelletraSmallToolStripButton1"
         Me.BelletraSmallToolStripButton1.ToolTipText = "Fügt einen neuen EAN Eintrag ein"
-        Me.BelletraSmallToolStripButton1.BelletraImageKey = "Plus"
+        Me.BelletraSmallToolStripButton1.EvrovanImageKey = "Plus"
         '
         'ToolStripSeparator1
         '
@@ -164,7 +164,7 @@ Partial Class ArtikelWichtigeVerlageEintragen
         Me.BindingNavigatorDeleteItem.Size = New System.Drawing.Size(23, 22)
         Me.BindingNavigatorDeleteItem.Text = "BelletraSmallToolStripButton1"
         Me.BindingNavigatorDeleteItem.ToolTipText = "Löscht den aktuell gewählten Eintrag"
-        Me.BindingNavigatorDeleteItem.BelletraImageKey = "Minus"
+        Me.BindingNavigatorDeleteItem.EvrovanImageKey = "Minus"
         '
         'TextBox1
         '
@@ -192,9 +192,9 @@ Partial Class ArtikelWichtigeVerlageEintragen
         Me.Margin = New System.Windows.Forms.Padding(6, 8, 6, 8)
         Me.Name = "ArtikelWichtigeVerlageEintragen"
         Me.Text = "Wichtige Verlage eintragen"
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
-        Me.BelletraFormWindowSaveOption = Belletra.Basis.FormsCore.UtilFormWindowSaveOption.PosAndSize
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         CType(Me.bsWVerlage, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.grdVerlage, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.bNavWVerlage, System.ComponentModel.ISupportInitialize).EndInit()
@@ -206,15 +206,15 @@ Partial Class ArtikelWichtigeVerlageEintragen
     End Sub
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents bsWVerlage As BindingSource
-    Friend WithEvents grdVerlage As Belletra.Basis.Controls.BelletraDataGridView
-    Friend WithEvents bNavWVerlage As Belletra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents grdVerlage As Quatero.Controls.EvrovanDataGridView
+    Friend WithEvents bNavWVerlage As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents BindingNavigatorCountItem As ToolStripLabel
     Friend WithEvents BindingNavigatorSeparator2 As ToolStripSeparator
     Friend WithEvents ToolStripLabel1 As ToolStripLabel
     Friend WithEvents txtAddISBNPraefix As ToolStripTextBox
-    Friend WithEvents BelletraSmallToolStripButton1 As Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents BelletraSmallToolStripButton1 As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
-    Friend WithEvents BindingNavigatorDeleteItem As Basis.Controls.BelletraSmallToolStripButton
+    Friend WithEvents BindingNavigatorDeleteItem As Quatero.Controls.EvrovanSmallToolStripButton
     Friend WithEvents TextBox1 As TextBox
     Friend WithEvents clmPraefix As DataGridViewTextBoxColumn
     Friend WithEvents clmBezeichnung As DataGridViewTextBoxColumn

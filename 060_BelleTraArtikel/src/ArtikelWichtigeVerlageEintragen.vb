@@ -5,7 +5,7 @@ Imports Belletra.Artikel.Allgemein
 ''' </summary>
 Public Class ArtikelWichtigeVerlageEintragen
 
-    Private m_SqlRe As Basis.Datenbank.SqlConnectResult
+    Private m_SqlRe As Quatero.Basis.Datenbank.SqlConnectResult
     Private m_ArtikelStapelOption As ArtikelStapelOption
 
 #Region "New"
@@ -43,14 +43,14 @@ Public Class ArtikelWichtigeVerlageEintragen
         End If
     End Sub
     Private Sub Löschen()
-        Dim result As Basis.Forms.BelletraMsgBoxResult =
-        Basis.Forms.BelletraMsgBox.Show("Aktuellen Datensatz wirklich löschen?", _
-                                                   Basis.Forms.BelletraMsgBoxStyle.VbYesNo, _
+        Dim result As Quatero.Basis.Forms.EvrovanMsgBoxResult =
+        Quatero.Basis.Forms.EvrovanMsgBox.Show("Aktuellen Datensatz wirklich löschen?", _
+                                                   Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, _
                                                    "Löschen", _
                                                    "Nicht löschen", _
                                                    "ArtikelDetailsEAN", _
                                                    "Löschen", "Frage")
-        If (result = Basis.Forms.BelletraMsgBoxResult.Yes) Then
+        If (result = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes) Then
             ' The row leaves only the bound DataTable here. Speichern sends the delete to the
             ' database and Lesen reloads.
             bsWVerlage.RemoveCurrent()
@@ -88,9 +88,9 @@ Public Class ArtikelWichtigeVerlageEintragen
             If (val = "") Then Exit Sub
             ' Duplicates are checked against the database, not the grid, so pending edits were
             ' saved first. Single quotes are doubled to keep the prefix inside the SQL literal.
-            Dim id As Int64 = Basis.Datentypen.UtilInt.NZ(Basis.Datenbank.SQLConnect.DLookUp("ID", "Artikel_WichtigeVerlage", "ISBNPräfix='" & val.Replace("'", "''") & "'"), 0)
-            If (Basis.Datentypen.UtilInt.NumLeer(id) = False) Then
-                Basis.Forms.BelletraMsgBox.Show("Dieser Präfix existiert bereits!" & vbCrLf & "Speichern nicht möglich!", , "Präfix schon vorhanden")
+            Dim id As Int64 = Quatero.Basis.Datentypen.UtilInt.NZ(Quatero.Basis.Datenbank.SQLConnect.DLookUp("ID", "Artikel_WichtigeVerlage", "ISBNPräfix='" & val.Replace("'", "''") & "'"), 0)
+            If (Quatero.Basis.Datentypen.UtilInt.NumLeer(id) = False) Then
+                Quatero.Basis.Forms.EvrovanMsgBox.Show("Dieser Präfix existiert bereits!" & vbCrLf & "Speichern nicht möglich!", , "Präfix schon vorhanden")
                 Exit Sub
             End If
 

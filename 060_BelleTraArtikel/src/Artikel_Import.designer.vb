@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Artikel_Import
-    Inherits BelleTra.Basis.Vorgaben.VorgabeForm
+    Inherits Quatero.Basis.Vorgaben.VorgabeForm
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -24,26 +24,26 @@ Partial Class Artikel_Import
         Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
         Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
-        Me.BelletraGroupBox1 = New BelleTra.Basis.Controls.BelletraGroupBox
+        Me.BelletraGroupBox1 = New Quatero.Controls.EvrovanGroupBox
         Me.Label2 = New System.Windows.Forms.Label
-        Me.tbxDateiname = New BelleTra.Basis.Controls.BelletraTextBox
-        Me.Quell_Pfad_Suchen = New BelleTra.Basis.Controls.BelletraButton
+        Me.tbxDateiname = New Quatero.Controls.EvrovanTextBox
+        Me.Quell_Pfad_Suchen = New Quatero.Controls.EvrovanButton
         Me.Label19 = New System.Windows.Forms.Label
-        Me.Start = New BelleTra.Basis.Controls.BelletraButton
+        Me.Start = New Quatero.Controls.EvrovanButton
         Me.ImportArt = New System.Windows.Forms.TabControl
         Me.Lohnminuten = New System.Windows.Forms.TabPage
-        Me.BelletraGroupBox2 = New BelleTra.Basis.Controls.BelletraGroupBox
-        Me.btnZeileLoeschen = New BelleTra.Basis.Controls.BelletraButton
-        Me.cboImportType = New BelleTra.Basis.Controls.BelletraComboBox
-        Me.btnImportLöschen = New BelleTra.Basis.Controls.BelletraButton
-        Me.bNavImport = New BelleTra.Basis.Controls.BelletraBindingNavigator(Me.components)
+        Me.BelletraGroupBox2 = New Quatero.Controls.EvrovanGroupBox
+        Me.btnZeileLoeschen = New Quatero.Controls.EvrovanButton
+        Me.cboImportType = New Quatero.Controls.EvrovanComboBox
+        Me.btnImportLöschen = New Quatero.Controls.EvrovanButton
+        Me.bNavImport = New Quatero.Controls.EvrovanBindingNavigator(Me.components)
         Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
-        Me.btnImportDazu = New BelleTra.Basis.Controls.BelletraButton
+        Me.btnImportDazu = New Quatero.Controls.EvrovanButton
         Me.Label1 = New System.Windows.Forms.Label
-        Me.grdImport = New BelleTra.Basis.Controls.BelletraDataGridView
-        Me.colExcelFelder = New BelleTra.Basis.Controls.DataGridViewMultiColumnComboColumn
-        Me.colArtikelfelder = New BelleTra.Basis.Controls.DataGridViewMultiColumnComboColumn
+        Me.grdImport = New Quatero.Controls.EvrovanDataGridView
+        Me.colExcelFelder = New Quatero.Controls.DataGridViewMultiColumnComboColumn
+        Me.colArtikelfelder = New Quatero.Controls.DataGridViewMultiColumnComboColumn
         Me.ImportTyp = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.colSpalte = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.colBezeichnung = New System.Windows.Forms.DataGridViewTextBoxColumn
@@ -56,7 +56,7 @@ Partial Class Artikel_Import
         Me.chkVK_BLock = New System.Windows.Forms.CheckBox
         Me.chkMatch_BLock = New System.Windows.Forms.CheckBox
         Me.chkVerlag_BLock = New System.Windows.Forms.CheckBox
-        Me.cmbLieferant = New BelleTra.Basis.Controls.BelletraComboBox
+        Me.cmbLieferant = New Quatero.Controls.EvrovanComboBox
         Me.Label4 = New System.Windows.Forms.Label
         Me.Label3 = New System.Windows.Forms.Label
         Me.chkArtikelAkt = New System.Windows.Forms.CheckBox
@@ -92,7 +92,7 @@ Partial Class Artikel_Import
         Me.BelletraGroupBox1.TabIndex = 7
         Me.BelletraGroupBox1.TabStop = False
         Me.BelletraGroupBox1.Text = "Importdatei auswählen"
-        Me.BelletraGroupBox1.BelletraScalingEnabled = True
+        Me.BelletraGroupBox1.EvrovanScalingEnabled = True
         '
         'Label2
         '
@@ -114,16 +114,16 @@ Partial Class Artikel_Import
         Me.tbxDateiname.Size = New System.Drawing.Size(829, 20)
         Me.tbxDateiname.TabIndex = 64
         Me.tbxDateiname.Tag = "Daten"
-        Me.tbxDateiname.BelletraDataBoundProzentBox = False
-        Me.tbxDateiname.BelletraFormatEnabled = False
-        Me.tbxDateiname.BelletraFormatString = "#,##0.00"
-        Me.tbxDateiname.BelletraFormatValueTyp = BelleTra.Basis.Controls.BelletraTextBox.BelletraFormatValueType.Zahl
-        Me.tbxDateiname.BelletraOnFocusCursorOnTextEnd = False
-        Me.tbxDateiname.BelletraOnFocusTextSelected = False
-        Me.tbxDateiname.BelletraProzentAusgabeAktivieren = False
-        Me.tbxDateiname.BelletraProzentText = "0,00000"
-        Me.tbxDateiname.BelletraSetDefaultValue = True
-        Me.tbxDateiname.BelletraWinContextMenuEnabled = True
+        Me.tbxDateiname.EvrovanDataBoundProzentBox = False
+        Me.tbxDateiname.EvrovanFormatEnabled = False
+        Me.tbxDateiname.EvrovanFormatString = "#,##0.00"
+        Me.tbxDateiname.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
+        Me.tbxDateiname.EvrovanOnFocusCursorOnTextEnd = False
+        Me.tbxDateiname.EvrovanOnFocusTextSelected = False
+        Me.tbxDateiname.EvrovanProzentAusgabeAktivieren = False
+        Me.tbxDateiname.EvrovanProzentText = "0,00000"
+        Me.tbxDateiname.EvrovanSetDefaultValue = True
+        Me.tbxDateiname.EvrovanWinContextMenuEnabled = True
         '
         'Quell_Pfad_Suchen
         '
@@ -146,9 +146,9 @@ Partial Class Artikel_Import
         Me.Quell_Pfad_Suchen.Belletra_BorderRadius = 0
         Me.Quell_Pfad_Suchen.Belletra_BorderSize = 1
         Me.Quell_Pfad_Suchen.Belletra_UseCustomFlatDesign = False
-        Me.Quell_Pfad_Suchen.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.klein
-        Me.Quell_Pfad_Suchen.BelletraClickOnEnter = False
-        Me.Quell_Pfad_Suchen.BelletraImageKey = "OpenFile"
+        Me.Quell_Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.Quell_Pfad_Suchen.EvrovanClickOnEnter = False
+        Me.Quell_Pfad_Suchen.EvrovanImageKey = "OpenFile"
         '
         'Label19
         '
@@ -183,9 +183,9 @@ Partial Class Artikel_Import
         Me.Start.Belletra_BorderRadius = 0
         Me.Start.Belletra_BorderSize = 1
         Me.Start.Belletra_UseCustomFlatDesign = False
-        Me.Start.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.klein
-        Me.Start.BelletraClickOnEnter = False
-        Me.Start.BelletraImageKey = ""
+        Me.Start.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.Start.EvrovanClickOnEnter = False
+        Me.Start.EvrovanImageKey = ""
         '
         'ImportArt
         '
@@ -230,7 +230,7 @@ Partial Class Artikel_Import
         Me.BelletraGroupBox2.TabIndex = 77
         Me.BelletraGroupBox2.TabStop = False
         Me.BelletraGroupBox2.Text = "Import"
-        Me.BelletraGroupBox2.BelletraScalingEnabled = True
+        Me.BelletraGroupBox2.EvrovanScalingEnabled = True
         '
         'btnZeileLoeschen
         '
@@ -255,9 +255,9 @@ Partial Class Artikel_Import
         Me.btnZeileLoeschen.Belletra_BorderRadius = 0
         Me.btnZeileLoeschen.Belletra_BorderSize = 1
         Me.btnZeileLoeschen.Belletra_UseCustomFlatDesign = False
-        Me.btnZeileLoeschen.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.klein
-        Me.btnZeileLoeschen.BelletraClickOnEnter = False
-        Me.btnZeileLoeschen.BelletraImageKey = "Minus"
+        Me.btnZeileLoeschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnZeileLoeschen.EvrovanClickOnEnter = False
+        Me.btnZeileLoeschen.EvrovanImageKey = "Minus"
         '
         'cboImportType
         '
@@ -293,9 +293,9 @@ Partial Class Artikel_Import
         Me.btnImportLöschen.Belletra_BorderRadius = 0
         Me.btnImportLöschen.Belletra_BorderSize = 1
         Me.btnImportLöschen.Belletra_UseCustomFlatDesign = False
-        Me.btnImportLöschen.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.klein
-        Me.btnImportLöschen.BelletraClickOnEnter = False
-        Me.btnImportLöschen.BelletraImageKey = "Minus"
+        Me.btnImportLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnImportLöschen.EvrovanClickOnEnter = False
+        Me.btnImportLöschen.EvrovanImageKey = "Minus"
         '
         'bNavImport
         '
@@ -356,9 +356,9 @@ Partial Class Artikel_Import
         Me.btnImportDazu.Belletra_BorderRadius = 0
         Me.btnImportDazu.Belletra_BorderSize = 1
         Me.btnImportDazu.Belletra_UseCustomFlatDesign = False
-        Me.btnImportDazu.BelletraButtonSize = BelleTra.Basis.Controls.BelletraButton.BelletraButtonSizeOption.klein
-        Me.btnImportDazu.BelletraClickOnEnter = False
-        Me.btnImportDazu.BelletraImageKey = "Plus"
+        Me.btnImportDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
+        Me.btnImportDazu.EvrovanClickOnEnter = False
+        Me.btnImportDazu.EvrovanImageKey = "Plus"
         '
         'Label1
         '
@@ -405,10 +405,10 @@ Partial Class Artikel_Import
         Me.grdImport.Size = New System.Drawing.Size(944, 156)
         Me.grdImport.TabIndex = 70
         Me.grdImport.Tag = "Daten"
-        Me.grdImport.BelletraDGVColsNotInvisible = Nothing
-        Me.grdImport.BelletraDGVEditColumns = Nothing
-        Me.grdImport.BelletraDGVRegistryKey = ""
-        Me.grdImport.BelletraDGVSaveOption = BelleTra.Basis.Controls.BelletraDataGridViewSaveOption.NurGrösseUndPosition
+        Me.grdImport.EvrovanDGVColsNotInvisible = Nothing
+        Me.grdImport.EvrovanDGVEditColumns = Nothing
+        Me.grdImport.EvrovanDGVRegistryKey = ""
+        Me.grdImport.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NurGrösseUndPosition
         '
         'colExcelFelder
         '
@@ -417,7 +417,7 @@ Partial Class Artikel_Import
         Me.colExcelFelder.HeaderText = "Excelfelder"
         Me.colExcelFelder.Name = "colExcelFelder"
         Me.colExcelFelder.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.colExcelFelder.BelletraMouseWheelEnabled = True
+        Me.colExcelFelder.EvrovanMouseWheelEnabled = True
         Me.colExcelFelder.Width = 150
         '
         'colArtikelfelder
@@ -427,7 +427,7 @@ Partial Class Artikel_Import
         Me.colArtikelfelder.HeaderText = "Artikelfelder"
         Me.colArtikelfelder.Name = "colArtikelfelder"
         Me.colArtikelfelder.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.colArtikelfelder.BelletraMouseWheelEnabled = True
+        Me.colArtikelfelder.EvrovanMouseWheelEnabled = True
         Me.colArtikelfelder.Width = 150
         '
         'ImportTyp
@@ -649,11 +649,11 @@ Partial Class Artikel_Import
         Me.Controls.Add(Me.ImportArt)
         Me.Name = "Artikel_Import"
         Me.Text = " "
-        Me.BelletraFormAutoBackColorEnabled = False
-        Me.BelletraFormBackupLeft = 15
-        Me.BelletraFormBackupTop = 15
-        Me.BelletraFormControlsEnabledSetzen = True
-        Me.BelletraFormWindowSaveOption = BelleTra.Basis.FormsCore.UtilFormWindowSaveOption.none
+        Me.EvrovanFormAutoBackColorEnabled = False
+        Me.EvrovanFormBackupLeft = 15
+        Me.EvrovanFormBackupTop = 15
+        Me.EvrovanFormControlsEnabledSetzen = True
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.BelletraGroupBox1.ResumeLayout(False)
         Me.BelletraGroupBox1.PerformLayout()
         Me.ImportArt.ResumeLayout(False)
@@ -669,36 +669,36 @@ Partial Class Artikel_Import
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents BelletraGroupBox1 As BelleTra.Basis.Controls.BelletraGroupBox
-    Friend WithEvents tbxDateiname As BelleTra.Basis.Controls.BelletraTextBox
-    Friend WithEvents Quell_Pfad_Suchen As BelleTra.Basis.Controls.BelletraButton
+    Friend WithEvents BelletraGroupBox1 As Quatero.Controls.EvrovanGroupBox
+    Friend WithEvents tbxDateiname As Quatero.Controls.EvrovanTextBox
+    Friend WithEvents Quell_Pfad_Suchen As Quatero.Controls.EvrovanButton
     Friend WithEvents Label19 As System.Windows.Forms.Label
-    Friend WithEvents Start As BelleTra.Basis.Controls.BelletraButton
+    Friend WithEvents Start As Quatero.Controls.EvrovanButton
     Friend WithEvents ImportArt As System.Windows.Forms.TabControl
     Friend WithEvents Lohnminuten As System.Windows.Forms.TabPage
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents grdImport As BelleTra.Basis.Controls.BelletraDataGridView
+    Friend WithEvents grdImport As Quatero.Controls.EvrovanDataGridView
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents cboImportType As BelleTra.Basis.Controls.BelletraComboBox
-    Friend WithEvents btnImportDazu As BelleTra.Basis.Controls.BelletraButton
-    Friend WithEvents btnImportLöschen As BelleTra.Basis.Controls.BelletraButton
+    Friend WithEvents cboImportType As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents btnImportDazu As Quatero.Controls.EvrovanButton
+    Friend WithEvents btnImportLöschen As Quatero.Controls.EvrovanButton
     Friend WithEvents bSource As System.Windows.Forms.BindingSource
-    Friend WithEvents bNavImport As BelleTra.Basis.Controls.BelletraBindingNavigator
+    Friend WithEvents bNavImport As Quatero.Controls.EvrovanBindingNavigator
     Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents chkArtikelAkt As System.Windows.Forms.CheckBox
     Friend WithEvents Faktor As System.Windows.Forms.NumericUpDown
     Friend WithEvents lblFaktor As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents BelletraGroupBox2 As BelleTra.Basis.Controls.BelletraGroupBox
+    Friend WithEvents BelletraGroupBox2 As Quatero.Controls.EvrovanGroupBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents chkAuchNummer As System.Windows.Forms.CheckBox
-    Friend WithEvents btnZeileLoeschen As BelleTra.Basis.Controls.BelletraButton
+    Friend WithEvents btnZeileLoeschen As Quatero.Controls.EvrovanButton
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents cmbLieferant As BelleTra.Basis.Controls.BelletraComboBox
-    Friend WithEvents colExcelFelder As BelleTra.Basis.Controls.DataGridViewMultiColumnComboColumn
-    Friend WithEvents colArtikelfelder As BelleTra.Basis.Controls.DataGridViewMultiColumnComboColumn
+    Friend WithEvents cmbLieferant As Quatero.Controls.EvrovanComboBox
+    Friend WithEvents colExcelFelder As Quatero.Controls.DataGridViewMultiColumnComboColumn
+    Friend WithEvents colArtikelfelder As Quatero.Controls.DataGridViewMultiColumnComboColumn
     Friend WithEvents ImportTyp As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colSpalte As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colBezeichnung As System.Windows.Forms.DataGridViewTextBoxColumn

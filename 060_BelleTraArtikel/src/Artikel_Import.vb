@@ -1,12 +1,12 @@
 Option Compare Text
 
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis
 Imports System.Drawing.Bitmap
 Imports BelleTra.Artikel.Allgemein
 Imports Microsoft.Office.Interop.Excel.XlHAlign
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis.Forms
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Forms
 
 ''' <summary>
 ''' Form that imports the first worksheet of an Excel file into Artikel and Artikel Einkauf. It uses
@@ -14,7 +14,7 @@ Imports Belletra.Basis.Forms
 ''' Excel column to an article field.
 ''' </summary>
 Public Class Artikel_Import
-    Inherits BelleTra.Basis.Vorgaben.VorgabeForm
+    Inherits Quatero.Basis.Vorgaben.VorgabeForm
 
     Dim Pfad As String
     Dim m_Hkz As String
@@ -132,7 +132,7 @@ Public Class Artikel_Import
                     End If
                 Next
                 If Check = False Then
-                    BelletraMsgBox.Show("Achtung der gespeicherte Feldname: " & row.Cells("colExcelFelder").Value & " ist nicht mehr in der Exceldatei vorhanden", BelletraMsgBoxStyle.OKOnly)
+                    EvrovanMsgBox.Show("Achtung der gespeicherte Feldname: " & row.Cells("colExcelFelder").Value & " ist nicht mehr in der Exceldatei vorhanden", EvrovanMsgBoxStyle.ButtonOKOnly)
                     Exit For
                 End If
             Next
@@ -150,7 +150,7 @@ Public Class Artikel_Import
     Public Sub cbxExcleFelderSetzen()
         m_FelderEingelesen = False
         If UtilString.IsStringLeer(tbxDateiname.Text) Then
-            BelletraMsgBox.Show("Es wurde keine Excel Datei angegeben", BelletraMsgBoxStyle.OKOnly)
+            EvrovanMsgBox.Show("Es wurde keine Excel Datei angegeben", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 
@@ -369,11 +369,11 @@ Public Class Artikel_Import
         m_ImportTyp = UtilInt.NZ(cboImportType.SelectedValue)
 
         If UtilInt.NumLeer(m_ImportTyp) Then
-            BelletraMsgBox.Show("Es wurde kein Importschema gewählt", BelletraMsgBoxStyle.OKOnly)
+            EvrovanMsgBox.Show("Es wurde kein Importschema gewählt", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 
-        If BelletraMsgBox.Show("Möchten Sie das aktulle Importschema löschen", BelletraMsgBoxStyle.JaNein, "Import löschen", "nicht löschen", "Löschen") = BelletraMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Möchten Sie das aktulle Importschema löschen", EvrovanMsgBoxStyle.ButtonYesNo, "Import löschen", "nicht löschen", "Löschen") = EvrovanMsgBoxResult.EvrovanYes Then
             ' Removes all mapping rows of the scheme at once.
             ArtikelConnect.SqlConnector.RunSql("DELETE FROM Artikel_ExcelMitZuweisung WHERE ImportTyp=" & m_ImportTyp, True, True, 30)
             ImportcbxSetzen()
@@ -383,18 +383,18 @@ Public Class Artikel_Import
     End Sub
 
     Private Sub ImportSchemaAnlegen()
-        Dim Bez As String = BelletraEingabeBox.Show("Importbezeichnung", "Bitte Wert eingeben", "")
+        Dim Bez As String = EvrovanEingabeBox.Show("Importbezeichnung", "Bitte Wert eingeben", "")
         Dim tmpImportTyp As Integer
 
         If UtilString.IsStringLeer(Bez) Then
-            BelletraMsgBox.Show("Es wurde keine Bezeichnung angegeben", BelletraMsgBoxStyle.OKOnly)
+            EvrovanMsgBox.Show("Es wurde keine Bezeichnung angegeben", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 
         ' Scheme names must be unique, because the combo box groups its rows by ImportTyp and
         ' name.
         If Not UtilString.IsStringLeer(ArtikelConnect.SqlConnector.DLookUp("Bezeichnung", "Artikel_ExcelMitZuweisung", "Bezeichnung='" & Bez.Replace("'", "''") & "'")) Then
-            BelletraMsgBox.Show("Die von Ihnen eingegebene Bezeichnung ist schon vorhanden", BelletraMsgBoxStyle.OKOnly)
+            EvrovanMsgBox.Show("Die von Ihnen eingegebene Bezeichnung ist schon vorhanden", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 
@@ -402,7 +402,7 @@ Public Class Artikel_Import
         m_ImportTyp = UtilInt.NZ(ArtikelConnect.SqlConnector.DMax("ImportTyp", "Artikel_ExcelMitZuweisung", "")) + 1
         m_ImportBezeichnung = Bez
 
-        If BelletraMsgBox.Show("Sollten die Excel Spalten die gleichen Bezeichnung haben, wie die Spalten in der Artikeltabelle, können diese jetzt automatisch zugeordnet werden", BelletraMsgBoxStyle.JaNein, "Auomatische Zurordnung starten", "Abbrechen") = BelletraMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Sollten die Excel Spalten die gleichen Bezeichnung haben, wie die Spalten in der Artikeltabelle, können diese jetzt automatisch zugeordnet werden", EvrovanMsgBoxStyle.ButtonYesNo, "Auomatische Zurordnung starten", "Abbrechen") = EvrovanMsgBoxResult.EvrovanYes Then
             If Me.m_FelderEingelesen = True AndAlso Not m_ExcelFelderDt Is Nothing AndAlso m_ExcelFelderDt.Rows.Count > 0 Then
                 For Each Zeile As DataRow In m_ExcelFelderDt.Rows
                     ' HKZ is never mapped automatically.
@@ -470,13 +470,13 @@ Public Class Artikel_Import
 
     Private Sub Quell_Pfad_Suchen_Click(sender As System.Object, e As System.EventArgs) Handles Quell_Pfad_Suchen.Click
         OrdnerWählen()
-        If BelletraMsgBox.Show("Felder der Tabelle jetzt einlesen", BelletraMsgBoxStyle.JaNein, "Felder einlesen", "Abbrechen", "Excel Tabelle lesen") = BelletraMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Felder der Tabelle jetzt einlesen", EvrovanMsgBoxStyle.ButtonYesNo, "Felder einlesen", "Abbrechen", "Excel Tabelle lesen") = EvrovanMsgBoxResult.EvrovanYes Then
             cbxExcleFelderSetzen()
 
             ' With no scheme yet, one is created at once; otherwise the first scheme is selected
             ' and its mapping loaded.
             If UtilInt.NZ(cboImportType.Items.Count, 0) = 0 Then
-                BelletraMsgBox.Show("Es wurde noch kein Import Schema angegelegt - Anlage erfolgt jetzt", BelletraMsgBoxStyle.OKOnly, "Felder einlesen", "Abbrechen", "Import Schema anlegen")
+                EvrovanMsgBox.Show("Es wurde noch kein Import Schema angegelegt - Anlage erfolgt jetzt", EvrovanMsgBoxStyle.ButtonOKOnly, "Felder einlesen", "Abbrechen", "Import Schema anlegen")
                 ImportSchemaAnlegen()
             Else
                 If Not (cboImportType.DataSource Is Nothing) Then
@@ -515,7 +515,7 @@ Public Class Artikel_Import
                 End If
             Next
             If Vorhanden = False Then
-                BelletraMsgBox.Show("Die ausgewählte Spalte konnte in der Excle Tabelle nicht gefunden werden. Eventuell haben Sie das falsch Schema zum Einlesen gewähl", BelletraMsgBoxStyle.DenyOnly)
+                EvrovanMsgBox.Show("Die ausgewählte Spalte konnte in der Excle Tabelle nicht gefunden werden. Eventuell haben Sie das falsch Schema zum Einlesen gewähl", EvrovanMsgBoxStyle.DenyOnly)
             End If
         ElseIf grdImport.Columns(SpaltenIndex).Name = "colArtikelFelder" AndAlso Not UtilString.IsStringLeer(grdImport.Item("colArtikelFelder", ZeilenIndex).Value) Then
             For Each Zeile As DataRow In m_ArtikelFelderDt.Rows
@@ -534,7 +534,7 @@ Public Class Artikel_Import
 
     Private Sub grdImport_CellClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdImport.CellClick
         If Not Me.m_FelderEingelesen Then
-            BelletraMsgBox.Show("Bitte wählen Sie zuerst die zu importierende Exceltabelle aus", BelletraMsgBoxStyle.OKOnly)
+            EvrovanMsgBox.Show("Bitte wählen Sie zuerst die zu importierende Exceltabelle aus", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
         m_AktZeile = e.RowIndex
@@ -613,7 +613,7 @@ Public Class Artikel_Import
 
     Private Sub ExcelTabelleLesenUndImportieren()
         If UtilString.IsStringLeer(tbxDateiname.Text) Then
-            BelletraMsgBox.Show("Es wurde keine Excel Datei angegeben", BelletraMsgBoxStyle.OKOnly)
+            EvrovanMsgBox.Show("Es wurde keine Excel Datei angegeben", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 
@@ -621,7 +621,7 @@ Public Class Artikel_Import
         Dim LieferantNr As Integer = cmbLieferant.SelectedValue
 
         If UtilInt.NumLeer(LieferantNr) Then
-            BelletraMsgBox.Show("Es wurde kein Lieferant angegeben", BelletraMsgBoxStyle.OKOnly)
+            EvrovanMsgBox.Show("Es wurde kein Lieferant angegeben", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 
@@ -1059,11 +1059,11 @@ Public Class Artikel_Import
             objexcel = Nothing
             Me.Cursor = Cursors.Default
             Dim strErgebnis As String = String.Format("Import abgeschlossen{0}{1}Datensätze wurden importiert.{2}Fehler beim Import von Artikeln: {3}{4}Fehler beim Import von Artikel Einkauf: {5}", vbCrLf, AnzArtikel.ToString, vbCrLf, anzArtikelErstellt.ToString, vbCrLf, anzImportError.ToString)
-            BelletraMsgBox.Show(AnzArtikel.ToString & " Datensätze wurden importiert", BelletraMsgBoxStyle.OKOnly)
+            EvrovanMsgBox.Show(AnzArtikel.ToString & " Datensätze wurden importiert", EvrovanMsgBoxStyle.ButtonOKOnly)
 
             Dim VerlagEinlesen As New Daten.clsDaten_Artikel_Verlagszuweisung
-            Dim Result = BelletraMsgBox.Show("Verlagszuweisung jetzt starten? Dies ist nur notwendig, wenn Sie mit unserem Tool 'Verlagszusammenschlüsse' arbeiten und es sich bei den importierten Artikeln um Bücher handelt.", BelletraMsgBoxStyle.JaNeinFrage, "JA - Zuweisung starten", "NEIN - bin fertig")
-            If Result = BelletraMsgBoxResult.Yes Then
+            Dim Result = EvrovanMsgBox.Show("Verlagszuweisung jetzt starten? Dies ist nur notwendig, wenn Sie mit unserem Tool 'Verlagszusammenschlüsse' arbeiten und es sich bei den importierten Artikeln um Bücher handelt.", EvrovanMsgBoxStyle.ButtonYesNo, "JA - Zuweisung starten", "NEIN - bin fertig")
+            If Result = EvrovanMsgBoxResult.EvrovanYes Then
                 VerlagEinlesen.VerlagsDaten_denArtikelnZuweisen(True)
             End If
         Catch ex As Exception
@@ -1079,7 +1079,7 @@ Public Class Artikel_Import
 
     Private Sub Start_Click(sender As System.Object, e As System.EventArgs) Handles Start.Click
         If CheckFelderPlausi() = False Then Exit Sub
-        If BelletraMsgBox.Show("Möchten Sie die ausgewählte Excel Datei importieren", BelletraMsgBoxStyle.JaNeinFrage, "Daten importieren", "Abbrechen", "Import Start") = BelletraMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Möchten Sie die ausgewählte Excel Datei importieren", EvrovanMsgBoxStyle.ButtonYesNo, "Daten importieren", "Abbrechen", "Import Start") = EvrovanMsgBoxResult.EvrovanYes Then
             ArtikelImportieren()
         End If
     End Sub

@@ -7,9 +7,9 @@ Public Class Util_NamedArray
 
         ' Both paths run the Access procedure "AddValue" with the name first, then the value.
         If Belletra.Artikel.Allgemein.ArtikelConnect.isAccessAktiv Then
-            Belletra.Basis.App.AccessApplication.Run("AddValue", VarName, value)
+            Quatero.Basis.App.AccessApplication.Run("AddValue", VarName, value)
         Else
-            With New Belletra.Basis.WPF.BelletraWpfAccessAufruf
+            With New Quatero.Basis.WPF.EvrovanWpfAccessAufruf
                 .RunFunctionWithArgs("AddValue", VarName, value)
             End With
         End If

@@ -1,6 +1,6 @@
 Imports Belletra.POS.FiskalyConnector
-Imports Belletra.Basis
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
 Imports Belletra.Basis.Logging.LibrasModul
 
 ''' <summary>

@@ -3,11 +3,11 @@ Imports System.Drawing.Printing
 Imports System.IO
 Imports System.IO.Ports
 Imports System.Text
-Imports Belletra.Basis
-Imports Belletra.Basis.App
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis
+Imports Quatero.Basis.App
+Imports Quatero.Basis.Datentypen
 Imports Belletra.Basis.Logging
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis.Registry
 Imports Belletra.Basis.Print
 Imports Belletra.Basis.Esc_Codes
 Imports Belletra.Basis.Variables

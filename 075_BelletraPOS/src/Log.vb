@@ -8,7 +8,7 @@ Public Class Log
     ''' </summary>
     Public Shared Sub Write(LogFile As String, Content As String, Mode As FileMode)
         If LogFile.Equals(String.Empty) Then
-            LogFile = Path.Combine(Belletra.Basis.App.ProgPfad.DatenPfad, "Kasse", "Logs")
+            LogFile = Path.Combine(Quatero.Basis.App.ProgPfad.DatenPfad, "Kasse", "Logs")
             If Not Directory.Exists(LogFile) Then
                 Directory.CreateDirectory(LogFile)
             End If
@@ -59,7 +59,7 @@ Public Class Log
     ''' </summary>
     Public Shared Function SchubladeLoggen(Reason As CashDrawer.CashOpenReason, LogFilePath As String) As Boolean
         Try
-            If Basis.Datentypen.UtilString.IsStringLeer(Basis.Datenbank.SQLConnect.ConnectionString) Then Return False
+            If Quatero.Basis.Datentypen.UtilString.IsStringLeer(Quatero.Basis.Datenbank.SQLConnect.ConnectionString) Then Return False
 
             With Basis.ObjectHandler.Ressources
                 If .SQLConnection IsNot Nothing Then

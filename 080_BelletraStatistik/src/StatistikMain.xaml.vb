@@ -26,10 +26,10 @@ Partial Public Class StatistikMain
         ' the registry company and Softwarehaus before Init runs.
         If _ProgIn.RegistryFirma Is Nothing Then
             _ProgIn.RegistryFirma = "dordeRel-Buch"
-            Belletra.Basis.Registry.RegistryStr.RegistryFirma = "dordeRel-Buch"
+            Quatero.Basis.Registry.RegistryStr.RegistryFirma = "dordeRel-Buch"
             Quatero.Basis.App.Softwarehaus = Quatero.Basis.App.Softwarehaus.Belletra
         Else
-            Belletra.Basis.Registry.RegistryStr.RegistryFirma = _ProgIn.RegistryFirma
+            Quatero.Basis.Registry.RegistryStr.RegistryFirma = _ProgIn.RegistryFirma
             Quatero.Basis.App.Softwarehaus = Quatero.Basis.App.Softwarehaus.Belletra
         End If
         System.Windows.Forms.Application.EnableVisualStyles()

@@ -1,4 +1,4 @@
-Imports BelleTra.Basis
+Imports Quatero.Basis
 
 Public Class ArtikelBase
     Implements Basis.Interfaces.IBelletraArtikelAllgArtikelBase
@@ -41,7 +41,7 @@ Public Class ArtikelBase
         If AnzahlungsArtikel Then Return True
 
         If Not Datentypen.UtilString.IsStringLeer(Warengruppe) Then
-            Dim dtWG As DataTable = Basis.Datenbank.SQLConnect.GetData("SELECT * FROM Warengruppen WHERE Warengruppe='" & Warengruppe.Replace("'", "''") & "' AND Anzahlung<>0")
+            Dim dtWG As DataTable = Quatero.Basis.Datenbank.SQLConnect.GetData("SELECT * FROM Warengruppen WHERE Warengruppe='" & Warengruppe.Replace("'", "''") & "' AND Anzahlung<>0")
             If dtWG.Rows.Count > 0 Then Return True
         End If
         Return False
@@ -61,7 +61,7 @@ Public Class ArtikelBase
             ' The whole assignment is skipped unless the setting VerlagsZusammenschlussVerwenden
             ' is on. Every path returns 0, and exceptions are swallowed, so callers cannot see
             ' whether anything was written.
-            If Basis.Datentypen.UtilBool.NZ(Vorgaben.VorgabeBool.GetVorgabewert("VerlagsZusammenschlussVerwenden", False)) Then
+            If Quatero.Basis.Datentypen.UtilBool.NZ(Vorgaben.VorgabeBool.GetVorgabewert("VerlagsZusammenschlussVerwenden", False)) Then
                 isbnBarsortiment = ArtikelConnect.SqlConnector.DLookUp("isBarsortiment", "Adressen", "Gruppe=" & 3 & " AND Nummer=" & AufAdrNummer)
                 TypIDAuf = ArtikelConnect.SqlConnector.DLookUp("TypID", "Adressen", "Gruppe=" & 3 & " AND Nummer=" & AufAdrNummer)
                 VerlagszuweisungLesbar = ArtikelConnect.SqlConnector.DLookUp("SuchName", "Adressen", "Gruppe=" & 3 & " AND Nummer=" & AufAdrNummer)
@@ -199,7 +199,7 @@ Public Class ArtikelBase
                 If result2 > 0 Then Return result2
             End If
 
-            If Basis.Datentypen.UtilBool.NZ(Vorgaben.VorgabeBool.GetVorgabewert("VerlagsZusammenschlussVerwenden", False)) Then
+            If Quatero.Basis.Datentypen.UtilBool.NZ(Vorgaben.VorgabeBool.GetVorgabewert("VerlagsZusammenschlussVerwenden", False)) Then
                 Dim drVerlagOrA As DataRow
                 Dim dtVerlagOrAs As DataTable
                 Dim intMinLength As Integer = MinLängeErmitteln()
@@ -1417,7 +1417,7 @@ Public Class ArtikelBase
     ''' </summary>
     Public Shared Function HasBestandsbuchungen(ByVal Artikelident As Long) As Boolean
         Dim i As Long
-        i = Basis.Datenbank.SQLConnect.DCount("Artikelident", "Artikel_BestandBuchungen", String.Format("Artikelident={0}", Artikelident.ToString))
+        i = Quatero.Basis.Datenbank.SQLConnect.DCount("Artikelident", "Artikel_BestandBuchungen", String.Format("Artikelident={0}", Artikelident.ToString))
         Return (i > 0)
     End Function
 
@@ -1431,7 +1431,7 @@ Public Class ArtikelBase
 
     Public Function HasBestand(ByVal Artikelident As Long) As Boolean
         Dim i As Integer
-        i = Datentypen.UtilInt.NZ(Basis.Datenbank.SQLConnect.DLookUp("Bestand", "Artikel", String.Format("Artikelident={0}", Artikelident.ToString)), 0)
+        i = Datentypen.UtilInt.NZ(Quatero.Basis.Datenbank.SQLConnect.DLookUp("Bestand", "Artikel", String.Format("Artikelident={0}", Artikelident.ToString)), 0)
         Return (i > 0)
     End Function
 
@@ -1444,12 +1444,12 @@ Public Class ArtikelBase
     ''' </summary>
     Public Shared Function HasWareneingänge(Artikelident) As Boolean
         Dim i As Long
-        i = Basis.Datenbank.SQLConnect.DCount("VorgangNr", "Artikel_LieferantBestellungen_Details", String.Format("Artikelident={0} AND MengeZugewiesen > 0", Artikelident.ToString))
+        i = Quatero.Basis.Datenbank.SQLConnect.DCount("VorgangNr", "Artikel_LieferantBestellungen_Details", String.Format("Artikelident={0} AND MengeZugewiesen > 0", Artikelident.ToString))
         Return (i > 0)
     End Function
 
     Public Function GetDefaultBearbeiter() As String
-        Return Basis.Registry.RegistryStr.GetSetting(Basis.Registry.RegistrySection.LibrasInstall, "Bearbeiter")
+        Return Quatero.Basis.Registry.RegistryStr.GetSetting(Quatero.Basis.Registry.RegistrySection.LibrasInstall, "Bearbeiter")
     End Function
 
     Public Shared Function Suchen() As ArtikelBase
@@ -1701,10 +1701,10 @@ Public Class ArtikelBase
 
         ' An empty Artikelnummer is reported before an empty ISBN, so an article missing both gets
         ' ExistsButArtikelnummerEmpty. Nachlesen applies the same order.
-        If Basis.Datentypen.UtilString.IsStringLeer(dt.Rows(0).Item("Artikelnummer")) Then
+        If Quatero.Basis.Datentypen.UtilString.IsStringLeer(dt.Rows(0).Item("Artikelnummer")) Then
             Return New ArtikelExistResponse(ArtikelExistResponse.eExistsStatus.ExistsButArtikelnummerEmpty)
 
-        ElseIf Basis.Datentypen.UtilString.IsStringLeer(dt.Rows(0).Item("ISBN")) Then
+        ElseIf Quatero.Basis.Datentypen.UtilString.IsStringLeer(dt.Rows(0).Item("ISBN")) Then
             Return New ArtikelExistResponse(ArtikelExistResponse.eExistsStatus.ExistsButEanEmpty)
 
         Else
@@ -1837,10 +1837,10 @@ Public Class ArtikelBase
         If ForceRead Then DatenGelesen = False
 
         If DatenGelesen Then
-            If Basis.Datentypen.UtilString.IsStringLeer(Artikelnummer) Then
+            If Quatero.Basis.Datentypen.UtilString.IsStringLeer(Artikelnummer) Then
                 Return New ArtikelExistResponse(ArtikelExistResponse.eExistsStatus.ExistsButArtikelnummerEmpty)
 
-            ElseIf Basis.Datentypen.UtilString.IsStringLeer(ISBN) Then
+            ElseIf Quatero.Basis.Datentypen.UtilString.IsStringLeer(ISBN) Then
                 Return New ArtikelExistResponse(ArtikelExistResponse.eExistsStatus.ExistsButEanEmpty)
 
             Else
@@ -1988,10 +1988,10 @@ Public Class ArtikelBase
             sw.Restart()
             Logging.Debug(Logging.LibrasModul.ArtikelStamm, sb.ToString)
 
-            If Basis.Datentypen.UtilString.IsStringLeer(Artikelnummer) Then
+            If Quatero.Basis.Datentypen.UtilString.IsStringLeer(Artikelnummer) Then
                 rslt = New ArtikelExistResponse(ArtikelExistResponse.eExistsStatus.ExistsButArtikelnummerEmpty)
 
-            ElseIf Basis.Datentypen.UtilString.IsStringLeer(ISBN) Then
+            ElseIf Quatero.Basis.Datentypen.UtilString.IsStringLeer(ISBN) Then
                 rslt = New ArtikelExistResponse(ArtikelExistResponse.eExistsStatus.ExistsButEanEmpty)
 
             Else
@@ -2086,7 +2086,7 @@ Public Class ArtikelBase
         ' CInt(True) is −1 in Visual Basic, so Math.Abs turns each flag into 1 or 0 for the SQL
         ' function. The VK decimal comma is replaced by a point so the SQL literal parses as a
         ' number. FürKundeNr left at Nothing is passed as 0.
-        Return Basis.Datentypen.UtilDouble.NZ(Datenbank.SQLConnect.GetOneValue($"SELECT dbo.Artikel_GetArtikelVK({VK.ToString.Replace(",", ".")},{ArtikelIdent},{Math.Abs(CInt(CalcSonderpreis))},{Math.Abs(CInt(NettoPreisBerechnen))},'HW',{Math.Abs(CInt(VkFürOrganschaft))},{FürKundeNr.ToString},{PreisFürAnzahlArtikel},{Math.Abs(CInt(isReservierungsModus))},{Math.Abs(CInt(FürRechnung))},{LieferantNr_Preisbasis})"))
+        Return Quatero.Basis.Datentypen.UtilDouble.NZ(Datenbank.SQLConnect.GetOneValue($"SELECT dbo.Artikel_GetArtikelVK({VK.ToString.Replace(",", ".")},{ArtikelIdent},{Math.Abs(CInt(CalcSonderpreis))},{Math.Abs(CInt(NettoPreisBerechnen))},'HW',{Math.Abs(CInt(VkFürOrganschaft))},{FürKundeNr.ToString},{PreisFürAnzahlArtikel},{Math.Abs(CInt(isReservierungsModus))},{Math.Abs(CInt(FürRechnung))},{LieferantNr_Preisbasis})"))
     End Function
 
     ''' <summary>
@@ -2393,7 +2393,7 @@ Public Class ArtikelBase
                                 If Not OlinelinfoBestellartikel Is Nothing Then
                                     OlinelinfoBestellartikel.Meldetext = ""
                                     Try
-                                        OlinelinfoBestellartikel.MengeLieferbar = Datentypen.UtilDouble.NZ(Basis.Datenbank.SQLConnect.DLookUp("Bestand", "Artikel_FilialBestände", String.Format("ISBN='{0}' AND FilialNr = {1}", ISBN.Replace("'", "''"), LieferantNr)), 0)
+                                        OlinelinfoBestellartikel.MengeLieferbar = Datentypen.UtilDouble.NZ(Quatero.Basis.Datenbank.SQLConnect.DLookUp("Bestand", "Artikel_FilialBestände", String.Format("ISBN='{0}' AND FilialNr = {1}", ISBN.Replace("'", "''"), LieferantNr)), 0)
                                     Catch ex As Exception
                                         OlinelinfoBestellartikel.MengeLieferbar = "0"
                                     End Try
@@ -2500,7 +2500,7 @@ Public Class ArtikelBase
         ' After a successful online import of a new article, the ident is taken from the row the
         ' import created for this ISBN.
         If result AndAlso Me.ArtikelIdent = 0 Then
-            ArtikelIdent = Basis.Datenbank.SQLConnect.DLookUp("Artikelident", "Artikel", String.Format("ISBN = '{0}'", Me.ISBN.Replace("'", "''")))
+            ArtikelIdent = Quatero.Basis.Datenbank.SQLConnect.DLookUp("Artikelident", "Artikel", String.Format("ISBN = '{0}'", Me.ISBN.Replace("'", "''")))
         End If
 
         ' Reload runs even when the online update failed, so unsaved changes in the object are
@@ -2601,7 +2601,7 @@ Public Class ArtikelBase
         ' The row is created with only the number, then its ident is fetched by that number, and
         ' then Speichern writes all other fields. The lookup assumes the new Artikelnummer is
         ' unique in Artikel.
-        Dim oInsert As New Basis.Datenbank.SqlShortInsert("Artikel")
+        Dim oInsert As New Quatero.Basis.Datenbank.SqlShortInsert("Artikel")
         oInsert.AddFeldWithValue("ArtikelNummer", m_Artikelnummer)
         oInsert.Execute()
         ArtikelIdent = ArtikelConnect.SqlConnector.DLookUp("Artikelident", "Artikel", "Artikelnummer='" & Datentypen.UtilString.NZ(m_Artikelnummer).Replace("'", "''") & "'")
@@ -2614,7 +2614,7 @@ Public Class ArtikelBase
 
     Public Overridable Function Speichern() As Boolean
 
-        Dim oUpdate As New Basis.Datenbank.SqlShortUpdate("Artikel", "ArtikelIdent=" & m_ArtikelIdent)
+        Dim oUpdate As New Quatero.Basis.Datenbank.SqlShortUpdate("Artikel", "ArtikelIdent=" & m_ArtikelIdent)
         oUpdate.AddFeldWithValue("ArtikelArt", Datentypen.UtilInt.NZ(m_ArtikelArt))
         ' NZLeft cuts each text to the stated length before writing, so longer values are silently
         ' truncated. For example, an Artikelnummer longer than 13 characters is stored shortened.
@@ -3278,8 +3278,8 @@ Public Class ArtikelBase
         If Not Datentypen.UtilString.IsStringLeer((neuerMatchcode)) Then
             ' Abo titles are updated only where MatchcodeAktualisieren is set, while goods receipt
             ' rows always get the new matchcode. An empty matchcode changes neither table.
-            Basis.Datenbank.SQLConnect.RunSql($"UPDATE BuchAbos SET MatchCode='{neuerMatchcode.Replace("'", "''")}', Bezeichnung='{neuerTitel.Replace("'", "''")}' WHERE ArtikelIdent={ArtikelIdent} AND MatchcodeAktualisieren<>0")
-            Basis.Datenbank.SQLConnect.RunSql($"UPDATE BuchAbos_WarenEingang SET MatchCode='{neuerMatchcode.Replace("'", "''")}' WHERE ArtikelIdent={ArtikelIdent}")
+            Quatero.Basis.Datenbank.SQLConnect.RunSql($"UPDATE BuchAbos SET MatchCode='{neuerMatchcode.Replace("'", "''")}', Bezeichnung='{neuerTitel.Replace("'", "''")}' WHERE ArtikelIdent={ArtikelIdent} AND MatchcodeAktualisieren<>0")
+            Quatero.Basis.Datenbank.SQLConnect.RunSql($"UPDATE BuchAbos_WarenEingang SET MatchCode='{neuerMatchcode.Replace("'", "''")}' WHERE ArtikelIdent={ArtikelIdent}")
         End If
     End Sub
 
@@ -3386,7 +3386,7 @@ Public Class ArtikelBase
                 ' active. Any exception is discarded so a save never fails because of it.
                 If Basis.Variables.GlobalVar.DotNetAktiv_Bestellbuch Then
                     Using BI As New Bestellbuch.Access.InteropStart()
-                        BI.Init(Basis.Registry.RegistryStr.RegistryFirma)
+                        BI.Init(Quatero.Basis.Registry.RegistryStr.RegistryFirma)
                         BI.ArtikelChanged(Artikelident)
                     End Using
                 End If

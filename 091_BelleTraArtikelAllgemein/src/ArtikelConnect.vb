@@ -1,7 +1,7 @@
-Imports Belletra.Basis
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.Registry
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.Registry
+Imports Quatero.Basis.Datentypen
 Imports System.Data.SqlClient
 ''' <summary>
 ''' Shop-wide settings, loaded once from settings and the registry and exposed as read-only

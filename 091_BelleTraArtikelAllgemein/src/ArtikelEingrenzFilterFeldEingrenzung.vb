@@ -1,5 +1,5 @@
 Imports LiBraS.Artikel.Datenzugriff
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 
 ''' <summary>
 ''' One restriction of the article filter. NumericFelder, DateFelder, UserDef11 and UserDef12 are

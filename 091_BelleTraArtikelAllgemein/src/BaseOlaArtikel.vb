@@ -135,7 +135,7 @@ Public Class BaseOlaArtikel
 
 
             ' Only "J" means publisher delivery; Nothing and any other value give False.
-            If Basis.Datentypen.UtilString.NZ(rowPos.Verlagsauslieferung) = "J" Then
+            If Quatero.Basis.Datentypen.UtilString.NZ(rowPos.Verlagsauslieferung) = "J" Then
                 Phone_Verlagsauslieferung = True
             Else
                 Phone_Verlagsauslieferung = False
@@ -219,7 +219,7 @@ Public Class BaseOlaArtikel
             ' Line breaks are removed only from non-blank values; Nothing or blank values are
             ' stored unchanged.
             If Not String.IsNullOrWhiteSpace(value) Then
-                value = Basis.Datentypen.UtilString.ReplaceZeilenumbrüche(value, "")
+                value = Quatero.Basis.Datentypen.UtilString.ReplaceZeilenumbrüche(value, "")
             End If
 
             _Phone_Bestellzeichen = value
@@ -343,8 +343,8 @@ Public Class BaseOlaArtikel
             ' UrLieferantNr is used if it is not empty.
             If AnzAg > 0 Then
                 'Lieferant Row mit ablageverkehrsnummer nehmen
-                Dim verkehrsNr As String = Basis.Datentypen.UtilString.NZ(Belletra.Basis.Datenbank.SQLConnect.DLookUp("VerkehrsNr", "Adressen", "Gruppe=3 AND Nummer=" & pos.UrLieferantNr), "")
-                If Not Basis.Datentypen.UtilString.IsStringLeer(verkehrsNr) Then
+                Dim verkehrsNr As String = Quatero.Basis.Datentypen.UtilString.NZ(Quatero.Basis.Datenbank.SQLConnect.DLookUp("VerkehrsNr", "Adressen", "Gruppe=3 AND Nummer=" & pos.UrLieferantNr), "")
+                If Not Quatero.Basis.Datentypen.UtilString.IsStringLeer(verkehrsNr) Then
                     'Umleitung via AblageLieferant gefunden
                     Return verkehrsNr
                 End If

@@ -6,13 +6,13 @@ Imports LiBraS.Artikel.Datenzugriff.tblArtikel_KundenReservierung_DetailsTableAd
 Imports System.Data.SqlTypes
 Imports LiBraS.Artikel.Datenzugriff
 Imports BelleTra.Adressen.Allgemein
-Imports BelleTra.Basis
-Imports BelleTra.Basis.Datenbank
-Imports BelleTra.Basis.Datentypen
-Imports BelleTra.Basis.Forms
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Forms
 Imports BelleTra.Basis.Logging
 Imports BelleTra.Basis.Variables
-Imports BelleTra.Basis.Vorgaben
+Imports Quatero.Basis.Vorgaben
 
 ''' <summary>
 ''' One reservation, addressed by the key held in ReservierungsKey. With LfdNr above 0 it stands for
@@ -685,7 +685,7 @@ Public Class Reservierung
     Private Overloads Sub ReservierungInLagerbuchenImpl(ByRef GebuchteMenge As Double, FehlerInfo As Boolean, MSG_BuchungNichtMöglich As Boolean, inInventurbestandBuchen As Boolean, OhneBuchungsFrageBeiGroesser1 As Boolean)
         If OK Then
             If PosDaten Is Nothing Then
-                If FehlerInfo Then BelletraMsgBox.Show("Reservierungsvorgang nicht gefunden!")
+                If FehlerInfo Then EvrovanMsgBox.Show("Reservierungsvorgang nicht gefunden!")
             Else
                 If PosDaten.MengeZugewiesen > 0 Then
                     'Menge abfragen
@@ -735,7 +735,7 @@ Public Class Reservierung
                     'Info zurückgeben
                     GebuchteMenge = tMenge
                 Else
-                    If MSG_BuchungNichtMöglich Then If FehlerInfo Then BelletraMsgBox.Show("Die Reservierung ist bereits abgeschlossen, Lagerbuchung nicht möglich.")
+                    If MSG_BuchungNichtMöglich Then If FehlerInfo Then EvrovanMsgBox.Show("Die Reservierung ist bereits abgeschlossen, Lagerbuchung nicht möglich.")
                 End If
             End If
             ' Runs after every attempt while OK is True, so the next access rereads the head and

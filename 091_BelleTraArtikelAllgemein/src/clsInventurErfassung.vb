@@ -1,4 +1,4 @@
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 Public Class UtilInventurErfassung
     Public Const unbekannterArtikelMatchcode As String = "Inv:"
@@ -14,11 +14,11 @@ Public Class UtilInventurErfassung
         Dim tempIdent = IIf(String.IsNullOrWhiteSpace(aArtikel.ISBN), aArtikel.Artikelnummer, aArtikel.ISBN)
         Dim tempISbn = IIf(String.IsNullOrWhiteSpace(aArtikel.ISBN), "", aArtikel.ISBN)
         ' The quantity is scaled by the packaging unit. For example, "3" with VE_Menge 6 gives 18.
-        Dim obAngepassteVE_Menge As Double = GetVEAngepassteMenge(aArtikel, Basis.Datentypen.UtilDouble.NZ(menge))
+        Dim obAngepassteVE_Menge As Double = GetVEAngepassteMenge(aArtikel, Quatero.Basis.Datentypen.UtilDouble.NZ(menge))
 
         With TempRow
             .ArtikelIdent = aArtikel.ArtikelIdent
-            .Schlüsselwert = basis.Datentypen.UtilString.NZ(tempIdent, "")
+            .Schlüsselwert = Quatero.basis.Datentypen.UtilString.NZ(tempIdent, "")
             .Menge = obAngepassteVE_Menge
             .Status = 0
             .ErfasstDatum = DateTime.Now
@@ -52,7 +52,7 @@ Public Class UtilInventurErfassung
 
     Public Shared Function GetCurrentInventurID() As Integer
         Dim iId As Integer
-        Dim maxID As String = Basis.Datenbank.SQLConnect.DMax("ID", "Inventur", "")
+        Dim maxID As String = Quatero.Basis.Datenbank.SQLConnect.DMax("ID", "Inventur", "")
         Try
             ' An empty or non-numeric maximum falls back to 0 and logs an alert.
             iId = Integer.Parse(maxID)

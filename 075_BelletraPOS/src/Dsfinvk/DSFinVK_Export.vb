@@ -20,7 +20,7 @@ Public Class DSFinVK_Export
             End Try
         End If
         ' With an empty ExportFolder, the shared folder keeps its previous value.
-        If Not Basis.Datentypen.UtilString.IsStringLeer(ExportFolder) Then DSFinVK_DataHandler.ExportFolder = subFolder
+        If Not Quatero.Basis.Datentypen.UtilString.IsStringLeer(ExportFolder) Then DSFinVK_DataHandler.ExportFolder = subFolder
 
         'XML für kassendaten erstellen
         If ExportOptionen.Kassendaten Then

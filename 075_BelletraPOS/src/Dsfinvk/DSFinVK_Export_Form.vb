@@ -1,4 +1,4 @@
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 Imports Belletra.Kasse.Daten
 Imports Belletra.Kasse.Daten.Belege
 Imports Belletra.Kasse.Stammdaten
@@ -10,7 +10,7 @@ Public Class DSFinVK_Export_Form
 
     Public Sub New()
         InitializeComponent()
-        KasseConnect.SetDBConnectString(Belletra.Basis.Datenbank.SQLConnect.ConnectionString)
+        KasseConnect.SetDBConnectString(Quatero.Basis.Datenbank.SQLConnect.ConnectionString)
 
         ' Two separate tables keep the two combo boxes from sharing one binding position, so
         ' choosing one register does not move the other.
@@ -61,10 +61,10 @@ Public Class DSFinVK_Export_Form
         ' A year ending at 23:59:59 spans 364.99 days, or 365.99 in a leap year, so selecting
         ' 01.01.2024 to 31.12.2024 already triggers the question.
         If (bis - von).TotalDays > 365 Then
-            Select Case Belletra.Basis.Forms.BelletraMsgBox.Show("Sie haben einen Zeitraum größer als ein Jahr ausgewählt. Soll der Export jedes Jahr einzeln erzeugen?", Belletra.Basis.Forms.BelletraMsgBoxStyle.YesNo, "Jedes Jahr einzeln erzeugen",
+            Select Case Quatero.Basis.Forms.EvrovanMsgBox.Show("Sie haben einen Zeitraum größer als ein Jahr ausgewählt. Soll der Export jedes Jahr einzeln erzeugen?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Jedes Jahr einzeln erzeugen",
                        "Export wie angegen erzeugen",
                        "Export-Variante wählen")
-                Case Belletra.Basis.Forms.BelletraMsgBoxResult.Yes
+                Case Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes
                     singleYearExport = True
             End Select
         End If

@@ -1,5 +1,5 @@
 Imports System.Globalization
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 Imports System.IO
 Imports System.Text
 

@@ -1,6 +1,6 @@
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Datentypen
-Imports Belletra.Basis
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis
 
 Namespace Dsfinvk
 Public Class GoBD_Export

@@ -1,11 +1,11 @@
 Imports System.Collections.Generic
 Imports System.Text
 
-Imports Belletra.Basis
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis
+Imports Quatero.Basis.Datentypen
 Imports Belletra.Basis.KasseEnums
-Imports Belletra.Basis.Vorgaben
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Basis.Datenbank
 Imports Belletra.POS.Dsfinvk.Models
 
 

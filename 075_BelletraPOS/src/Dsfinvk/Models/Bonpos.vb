@@ -29,7 +29,7 @@ Public Class Bonpos
         ' --- 02.08.2024 -> Inhalt anpassen ab taxonomie 2.3
         ' die Vorgangsnr kann doppelt sein und ist somit nicht eindeutig. Daher beim Datum auch die Uhrzeit berücksichtigen
         ' Abschluss_FK um die im Z Bon enthaltenen Belege zu gruppieren
-        Dim dt As DataTable = Belletra.Basis.Datenbank.SQLConnect.GetData("SELECT b.Datum, b.Abschluss_FK, v.* FROM KassenVorgänge as v INNER JOIN KassenBelege as b on v.BelegNr = b.BelegNr and v.KassenNr = b.KassenNr  WHERE b.Datum>='" & Basis.Datentypen.UtilDate.DateToSQLFormatWithMilliSeconds(VonDatum) & "' AND b.Datum <='" & Basis.Datentypen.UtilDate.DateToSQLFormatWithMilliSeconds(BisDatum) & "'" & $" AND b.KassenNr >= {VonKassenNr} AND b.KassenNr <= {BisKassenNr} ORDER BY v.Datum, v.LfdNummer", False)
+        Dim dt As DataTable = Quatero.Basis.Datenbank.SQLConnect.GetData("SELECT b.Datum, b.Abschluss_FK, v.* FROM KassenVorgänge as v INNER JOIN KassenBelege as b on v.BelegNr = b.BelegNr and v.KassenNr = b.KassenNr  WHERE b.Datum>='" & Quatero.Basis.Datentypen.UtilDate.DateToSQLFormatWithMilliSeconds(VonDatum) & "' AND b.Datum <='" & Quatero.Basis.Datentypen.UtilDate.DateToSQLFormatWithMilliSeconds(BisDatum) & "'" & $" AND b.KassenNr >= {VonKassenNr} AND b.KassenNr <= {BisKassenNr} ORDER BY v.Datum, v.LfdNummer", False)
         ' --- ende 02.08.2024
 
         Dim isbn As String = ""
@@ -53,11 +53,11 @@ Public Class Bonpos
                 ' are reset only on non-bundle rows. This carry-over therefore depends on the
                 ' ORDER BY v.Datum, v.LfdNummer of the query.
                 Dim IsBundle As Boolean
-                If Not Basis.Datentypen.UtilString.IsStringLeer(r("BundleArtikel")) Then
+                If Not Quatero.Basis.Datentypen.UtilString.IsStringLeer(r("BundleArtikel")) Then
                     IsBundle = True
-                    If Basis.Datentypen.UtilInt.NZ(r("Artikelident"), 0) > 0 Then
-                        isbn = Basis.Datentypen.UtilString.NZ(r("ISBN"), "")
-                        artnr = Basis.Datentypen.UtilString.NZ(r("Artikelnummer"), "")
+                    If Quatero.Basis.Datentypen.UtilInt.NZ(r("Artikelident"), 0) > 0 Then
+                        isbn = Quatero.Basis.Datentypen.UtilString.NZ(r("ISBN"), "")
+                        artnr = Quatero.Basis.Datentypen.UtilString.NZ(r("Artikelnummer"), "")
                     End If
                 Else
                     IsBundle = False
@@ -69,13 +69,13 @@ Public Class Bonpos
                 ' Z_Erstellung Verweis auf den Z-Bon
                 ' einfach aus dem BonErstellungsDatum die Z_Erstellung und Z_Nr auslesen, so wie es beim Z-Bon gehandhabt wird
 
-                Dim abschlussid As Integer = Basis.Datentypen.UtilInt.NZ(r("Abschluss_FK"), 0)
+                Dim abschlussid As Integer = Quatero.Basis.Datentypen.UtilInt.NZ(r("Abschluss_FK"), 0)
                 ' Without a closing id, or when the closing row is not found, the line points to
                 ' 23:59:59 on its receipt day with Z_Nr 0. A receipt at 14:12 therefore gets the
                 ' same day at 23:59:59.
                 If abschlussid > 0 Then
                     ' One extra query runs for every row that has a closing id.
-                    Dim dtZ As DataTable = Belletra.Basis.Datenbank.SQLConnect.GetData("SELECT * FROM Kasse_AbschlussDaten WHERE ID=" & abschlussid, False)
+                    Dim dtZ As DataTable = Quatero.Basis.Datenbank.SQLConnect.GetData("SELECT * FROM Kasse_AbschlussDaten WHERE ID=" & abschlussid, False)
                     If dtZ IsNot Nothing AndAlso dtZ.Rows.Count > 0 Then
                         Dim drZ As DataRow = dtZ.Rows(0)
                         pos.Z_Erstellung = AbschlussDatum(drZ).ToString("yyyy-MM-ddTHH:mm:ssZ")
@@ -107,7 +107,7 @@ Public Class Bonpos
                     End Try
                 End If
 
-                pos.Artikeltext = Basis.Datentypen.UtilString.NZ(r("Matchcode"), "")
+                pos.Artikeltext = Quatero.Basis.Datentypen.UtilString.NZ(r("Matchcode"), "")
 
                 pos.Pos_Terminal_Id = ""
                 ' Any Vorgangsart not listed here leaves GV_Typ empty in the line and in the
@@ -151,8 +151,8 @@ Public Class Bonpos
                 pos.Inhaus = "1"
                 pos.P_Storno = ""
                 pos.Agentur_Id = "0"
-                pos.Art_Nr = Basis.Datentypen.UtilString.NZ(r("ArtikelNummer"), "")
-                pos.GTIN = Basis.Datentypen.UtilString.NZ(r("ISBN"), "")
+                pos.Art_Nr = Quatero.Basis.Datentypen.UtilString.NZ(r("ArtikelNummer"), "")
+                pos.GTIN = Quatero.Basis.Datentypen.UtilString.NZ(r("ISBN"), "")
                 pos.Warengr_Id = ""
                 pos.Warengr = ""
                 pos.Menge = r("Menge")
@@ -188,7 +188,7 @@ Public Class Bonpos
                 pf.Z_Nr = pos.Z_Nr
                 pf.BON_Id = pos.BON_Id
                 pf.Pos_Zeile = pos.POS_Zeile
-                If Basis.Datentypen.UtilInt.NZ(r("Rabatt"), 0) = 0 Then
+                If Quatero.Basis.Datentypen.UtilInt.NZ(r("Rabatt"), 0) = 0 Then
                     pf.Typ = "base_amount"
                 Else
                     pf.Typ = "dicount"

@@ -1,7 +1,7 @@
 Imports System.Collections.Generic
 Imports System.Text
 Imports Belletra.Kasse.Daten
-Imports Belletra.Basis
+Imports Quatero.Basis
 
 Namespace Dsfinvk.Models
 ''' <summary>

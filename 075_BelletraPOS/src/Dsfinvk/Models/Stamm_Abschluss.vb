@@ -2,7 +2,7 @@ Imports Belletra.Kasse.Daten.Kasse_AbschlussDatenTableAdapters
 Imports Belletra.Kasse.Daten.KassenTableAdapters
 Imports Belletra.Kasse.Daten.Kasse_AbschlussDaten
 Imports Belletra.Kasse.Daten
-Imports Belletra.Basis
+Imports Quatero.Basis
 Imports Belletra.Basis.KassenBelegeTableAdapters
 Imports Belletra.Basis.Variables
 

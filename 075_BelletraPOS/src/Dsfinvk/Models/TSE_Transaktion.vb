@@ -1,5 +1,5 @@
 Imports Belletra.POS.FiskalyConnector
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.Datenbank
 Imports System.Text
 
 Namespace Dsfinvk.Models
@@ -48,8 +48,8 @@ Namespace Dsfinvk.Models
                 objBonkopf_TSE.TSE_TaNr = CInt(dt.Rows(0)("Transaktionsnummer"))
                 ' Missing times become Date.MinValue, written as "0001-01-01T00:00:00Z". The T and
                 ' Z are copied literally and the time is formatted as stored.
-                objBonkopf_TSE.TSE_TA_Start = Basis.Datentypen.UtilDate.NZ(dt.Rows(0)("Start"), Date.MinValue).ToString("yyyy-MM-ddTHH:mm:ssZ")
-                objBonkopf_TSE.TSE_TA_Ende = Basis.Datentypen.UtilDate.NZ(dt.Rows(0)("Ende"), Date.MinValue).ToString("yyyy-MM-ddTHH:mm:ssZ")
+                objBonkopf_TSE.TSE_TA_Start = Quatero.Basis.Datentypen.UtilDate.NZ(dt.Rows(0)("Start"), Date.MinValue).ToString("yyyy-MM-ddTHH:mm:ssZ")
+                objBonkopf_TSE.TSE_TA_Ende = Quatero.Basis.Datentypen.UtilDate.NZ(dt.Rows(0)("Ende"), Date.MinValue).ToString("yyyy-MM-ddTHH:mm:ssZ")
                 objBonkopf_TSE.TSE_TA_Vorgangsart = "Kassenbeleg-V1"
                 objBonkopf_TSE.TSE_TA_SigZ = CInt(dt.Rows(0)("Signatur_Counter"))
                 objBonkopf_TSE.TSE_TA_Sig = CStr(dt.Rows(0)("Signatur"))

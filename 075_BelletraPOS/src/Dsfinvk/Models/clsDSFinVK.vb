@@ -1,6 +1,6 @@
 Imports System.Text
 Imports Belletra.Basis.Variables
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 
 Namespace Dsfinvk.Models
 

@@ -4,7 +4,7 @@ Imports LiBraS.Artikel.Datenzugriff
 Imports QuaveTix.Artikel.Datenzugriff.tblAdressen
 Imports QuaveTix.Artikel.Datenzugriff.tblArtikel
 
-Imports Belletra.Basis.Datentypen.UtilString
+Imports Quatero.Basis.Datentypen.UtilString
 Imports Belletra.Basis.Variables.GlobalVar
 
 

@@ -3,7 +3,7 @@ Option Compare Text
 Imports LiBraS.Artikel.Datenzugriff
 Imports System.Data.SqlClient
 Imports Quatero.Basis.Datenbank
-Imports BelleTra.Basis
+Imports Quatero.Basis
 
 
 Namespace Global.QuaveTix.Artikel.Datenzugriff
