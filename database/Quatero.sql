@@ -1517,3 +1517,199 @@ BEGIN
     SELECT RechNr, DATEADD(day, ISNULL(Zahlungsziel, 0), RechDatum) AS [fällig am] FROM DebiVerw_Rechnungen WHERE RechNr = @RechNr
 END
 GO
+
+-- Bank codes imported from the Bundesbank file (BankdateiProvider, 049).
+CREATE TABLE AdrBanken (
+    [Bankleitzahl] nvarchar(8) NOT NULL, [Merkmal] nvarchar(1) NULL, [Bezeichnung] nvarchar(58) NULL,
+    [PLZ] nvarchar(5) NULL, [Ort] nvarchar(35) NULL, [Kurzbezeichnung] nvarchar(27) NULL, [BIC] nvarchar(11) NULL)
+GO
+-- Registration values of the installation (Registrierung, 049 through 057's MSysObjects2 adapter).
+CREATE TABLE MSysObjects2 (
+    [Feldname] nvarchar(255) NOT NULL PRIMARY KEY,
+    [Wert] ntext NULL)
+GO
+
+-- Article data (087_QuateroArtikelDaten): the tables behind its typed DataSets, with the columns and
+-- types of their TableAdapters. Händler replaces the narrow table above, which typed the dealer code
+-- (HKZ, e.g. '0001') as int.
+
+-- ArtikelMakro_Kopf (typed DataSet ArtikelMakro_Kopf in 087_QuateroArtikelDaten)
+CREATE TABLE [dbo].[ArtikelMakro_Kopf] (
+    [HKZ] NVARCHAR(4) NULL,
+    [MakroNummer] NVARCHAR(MAX) NULL,
+    [Bezeichnung] NVARCHAR(100) NULL,
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [AnzahlArtikel] INT NULL,
+    [Gesamtpreis] FLOAT NULL,
+    [FuerOnlineZulassen] BIT NOT NULL DEFAULT (0),
+    [Typ] INT NULL,
+    [Gruppe] INT NULL,
+    CONSTRAINT [PK_ArtikelMakro_Kopf] PRIMARY KEY ([ID])
+);
+GO
+
+-- ArtikelMakros (typed DataSet ArtikelMakros in 087_QuateroArtikelDaten)
+CREATE TABLE [dbo].[ArtikelMakros] (
+    [HKZ] VARCHAR(4) NOT NULL,
+    [MakroNummer] VARCHAR(15) NOT NULL,
+    [ZeilenNummer] SMALLINT NOT NULL,
+    [SetMerker] VARCHAR(MAX) NULL,
+    [MatchCode] VARCHAR(MAX) NULL,
+    [Text] VARCHAR(MAX) NULL,
+    [AufrufMerker] VARCHAR(MAX) NULL,
+    [ArtikelNr] VARCHAR(MAX) NULL,
+    [Menge] FLOAT NULL,
+    [Ident] INT NULL,
+    [Haendler] VARCHAR(MAX) NULL,
+    [Kennung] INT NULL,
+    [VKz] SMALLINT NULL,
+    [VKz_String] VARCHAR(MAX) NULL,
+    [Text2] VARCHAR(MAX) NULL,
+    [Kennziffer] NVARCHAR(MAX) NULL,
+    [VonPos] SMALLINT NULL,
+    [BisPos] SMALLINT NULL,
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [Text_Manuell] VARCHAR(MAX) NULL,
+    [VK_Manuell] FLOAT NULL,
+    [LohnMinuten_Manuell] FLOAT NULL,
+    [LohnMinuten_Ignorieren] BIT NOT NULL DEFAULT (0),
+    CONSTRAINT [PK_ArtikelMakros] PRIMARY KEY ([ID])
+);
+GO
+
+-- Händler (typed DataSet Händler in 087_QuateroArtikelDaten, tblHaendler in 057)
+DROP TABLE Händler
+GO
+CREATE TABLE [dbo].[Händler] (
+    [Nummer] VARCHAR(4) NOT NULL,
+    [Name] VARCHAR(50) NULL,
+    [KundenNummer] VARCHAR(10) NULL,
+    [DatanormDatei] VARCHAR(MAX) NULL,
+    [LetzteDatanormDatei] TEXT NULL,
+    [NummerBeiLieferant] VARCHAR(20) NULL,
+    [NummerBeiUns] VARCHAR(10) NULL,
+    [DatanormPfad] VARCHAR(200) NULL,
+    [ProzAbweichung] FLOAT NULL,
+    [Standart] BIT NOT NULL DEFAULT (0),
+    [OnlineAPI_Server] VARCHAR(MAX) NULL,
+    [OnlineAPI_Proxy] VARCHAR(MAX) NULL,
+    [OnlineAPI_ProgName] VARCHAR(MAX) NULL,
+    [OnlineAPI_Mandant] VARCHAR(MAX) NULL,
+    [OnlineAPI_Betrieb] VARCHAR(MAX) NULL,
+    [OnlineAPI_KdNr] VARCHAR(MAX) NULL,
+    [OnlineAPI_Benutzer] VARCHAR(MAX) NULL,
+    [OnlineAPI_Passwort] VARCHAR(MAX) NULL,
+    [Sortierung] SMALLINT NULL,
+    [NettoPreiseLöschen] BIT NOT NULL DEFAULT (0),
+    [Anzahl] INT NULL,
+    [Data_LagerLöschen] BIT NOT NULL DEFAULT (0),
+    [Data_MatchcodeÄndern] BIT NOT NULL DEFAULT (0),
+    [Data_KurztextÄndern] BIT NOT NULL DEFAULT (0),
+    [Data_GesperrtePreiseNichtÄndern] BIT NOT NULL DEFAULT (0),
+    [Data_LohnMinutenErsetzen] BIT NOT NULL DEFAULT (0),
+    [Data_MitHistorie] BIT NOT NULL DEFAULT (0),
+    [Data_FaktorLohnÄndern] FLOAT NULL,
+    CONSTRAINT [PK_Händler] PRIMARY KEY ([Nummer])
+);
+GO
+
+-- Händler_DatanormOnline (typed DataSet Händler_DatanormOnline in 087_QuateroArtikelDaten)
+CREATE TABLE [dbo].[Händler_DatanormOnline] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [HKZ] NCHAR(4) NULL,
+    [Firmennummer] INT NULL,
+    [FirmenBez] NVARCHAR(MAX) NULL,
+    [KundenNummer] NVARCHAR(MAX) NULL,
+    [Benutzer] NVARCHAR(MAX) NULL,
+    [Passwort] NVARCHAR(MAX) NULL,
+    [WarenKorb] BIT NOT NULL DEFAULT (0),
+    [Evrovan_Benutzer] INT NULL,
+    [KundenNummer_IDS] VARCHAR(MAX) NULL,
+    [Benutzer_IDS] VARCHAR(MAX) NULL,
+    [Passwort_IDS] VARCHAR(MAX) NULL,
+    CONSTRAINT [PK_Händler_DatanormOnline] PRIMARY KEY ([ID])
+);
+GO
+
+-- RabattGruppen (typed DataSet RabattGruppen in 087_QuateroArtikelDaten)
+CREATE TABLE [dbo].[RabattGruppen] (
+    [HKZ] VARCHAR(255) NOT NULL,
+    [Nummer] VARCHAR(255) NOT NULL,
+    [Bezeichnung] VARCHAR(MAX) NULL,
+    [RabattKz] VARCHAR(MAX) NULL,
+    [Rabatt] FLOAT NULL,
+    [Prozent] FLOAT NULL,
+    [Zuschlag] FLOAT NULL,
+    [ZuschlagGruppe] VARCHAR(MAX) NULL,
+    [Art] TINYINT NULL,
+    [ZuschlagKleinteile] FLOAT NULL,
+    [ZuschlagGruppeKleinteile] VARCHAR(MAX) NULL,
+    CONSTRAINT [PK_RabattGruppen] PRIMARY KEY ([HKZ], [Nummer])
+);
+GO
+
+-- WarenGruppen (typed DataSet WarenGruppen in 087_QuateroArtikelDaten)
+CREATE TABLE [dbo].[WarenGruppen] (
+    [PK] INT IDENTITY(1,1) NOT NULL,
+    [HKZ] VARCHAR(MAX) NOT NULL,
+    [Haupt] VARCHAR(MAX) NOT NULL,
+    [Unter] VARCHAR(MAX) NOT NULL,
+    [Bezeichnung] VARCHAR(MAX) NULL,
+    [NichtÜbernehmen] BIT NOT NULL DEFAULT (0),
+    CONSTRAINT [PK_WarenGruppen] PRIMARY KEY ([PK])
+);
+GO
+
+-- Sub-articles of an article (Sätze.UnterArtikel, 087): quantity and control code per link.
+CREATE TABLE Artikel_UnterArtikel (
+    [HauptHKZ] varchar(4) NOT NULL, [HauptBestellNr] varchar(15) NOT NULL, [LfdNr] int NOT NULL,
+    [UnterHKZ] varchar(4) NULL, [UnterBestellNr] varchar(15) NULL, [Menge] float NULL, [Steuerung] int NULL,
+    PRIMARY KEY ([HauptHKZ], [HauptBestellNr], [LfdNr]))
+GO
+-- Pictures and file links of an article or bundle (Sätze.Artikel_Bilder_Verarbeiten, 087).
+CREATE TABLE Artikel_Bilder (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [HKZ] varchar(4) NULL, [BestellNummer] varchar(15) NULL, [BildTyp] int NULL, [Dateiname] nvarchar(255) NULL)
+GO
+-- The stored article search of ArtikelSuchenStored (087): the search keys against the search field
+-- that @IN_SuchArt names ("HKZ+" first when the dealer is given: then key 1 is the HKZ), in the
+-- direction of @IN_SuchRichtung (AKT equal, NEXT after, PREV before, RANDOM from the key on), at most
+-- @IN_AnzahlArtikel articles, deleted ones left out. Each row carries the article and the
+-- surcharges of its discount group (RabattGruppen of its HKZ and RabattGr).
+CREATE PROCEDURE [dbo].[ArtikelSuchen] @IN_Schlüssel_1 nvarchar(50), @IN_Schlüssel_2 nvarchar(50), @IN_Schlüssel_3 nvarchar(50),
+    @IN_Schlüssel_4 nvarchar(50), @IN_Schlüssel_5 nvarchar(50), @IN_SuchArt nvarchar(50), @IN_PreisGruppe nvarchar(10),
+    @IN_PreiseRunden bit, @IN_MitRundungsTabelle bit, @IN_MitKupfer bit, @IN_PreisPerBeruecksichtigen bit, @IN_Kupferpreis float,
+    @IN_Hauswährung int, @IN_Projektwährung int, @IN_WährungsFaktor float, @IN_AnzahlArtikel int, @IN_MitLangText bit,
+    @IN_NurWennLagerBestand bit, @IN_LagerNummer int, @IN_NurVerkaufte bit, @IN_MitRevSuche bit, @IN_SuchRichtung nvarchar(10),
+    @IN_GanzeNummer bit, @IN_TeilDerNummer bit, @IN_EkMitDreiNachkomma bit, @IN_ZuschlagsMultiAuchFuerListe bit,
+    @IN_AufrufVonModul int, @IN_AnzeigeArt int, @IN_VollTextSuche bit
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Feld nvarchar(50) = @IN_SuchArt, @HKZ nvarchar(50) = NULL, @Wert nvarchar(50) = @IN_Schlüssel_1
+    IF @Feld LIKE 'HKZ+%'
+    BEGIN
+        SET @Feld = SUBSTRING(@Feld, 5, 50)
+        SET @HKZ = @IN_Schlüssel_1
+        SET @Wert = @IN_Schlüssel_2
+    END
+    SELECT TOP (@IN_AnzahlArtikel) a.*,
+        ISNULL(r.Zuschlag, 0) AS VKZuschlagAuftrag, ISNULL(r.ZuschlagKleinteile, 0) AS VKZuschlagKleinteile,
+        1 + ISNULL(r.Zuschlag, 0) / 100 AS VKMultiAuftrag, 1 + ISNULL(r.ZuschlagKleinteile, 0) / 100 AS VKMultiKleinteile,
+        ISNULL(r.ZuschlagGruppe, '') AS Rab_ZuschlagGruppeAuftrag, ISNULL(r.ZuschlagGruppeKleinteile, '') AS Rab_ZuschlagGruppeKleinteile,
+        '' AS PreisArt, 0 AS LagerBestand, '' AS Lagerfach, a.RegieZuschlagsMultiFest AS Artikel_RegieZuschlagsMultiFest, 0 AS Sort,
+        CASE WHEN EXISTS (SELECT 1 FROM Artikel_UnterArtikel u WHERE u.HauptHKZ = a.HKZ AND u.HauptBestellNr = a.BestellNr) THEN 1 ELSE 0 END AS HauptArtikel
+    FROM (SELECT *, CASE @Feld WHEN 'Nummer' THEN CAST(Nummer AS nvarchar(20)) WHEN 'ArtikelNr' THEN ArtikelNummer
+            WHEN 'Matchcode' THEN MatchCode WHEN 'Text1' THEN Text1 WHEN 'Text2' THEN Text2 WHEN 'Text3' THEN Text3
+            WHEN 'AlternativeArtikelNr' THEN AlternativeArtikelNr WHEN 'EuroArtikelNr' THEN EuroArtikelNr ELSE BestellNr END AS SuchFeld
+          FROM Artikel) a
+    LEFT JOIN RabattGruppen r ON r.HKZ = a.HKZ AND r.Nummer = a.RabattGr
+    WHERE ISNULL(a.Gelöscht, 0) = 0 AND (@HKZ IS NULL OR a.HKZ = @HKZ)
+      AND (ISNULL(@Wert, '') = ''
+        OR (@IN_SuchRichtung = 'AKT' AND a.SuchFeld = @Wert)
+        OR (@IN_SuchRichtung = 'NEXT' AND a.SuchFeld > @Wert)
+        OR (@IN_SuchRichtung = 'PREV' AND a.SuchFeld < @Wert)
+        OR (@IN_SuchRichtung = 'RANDOM' AND a.SuchFeld >= @Wert))
+    ORDER BY CASE WHEN @IN_SuchRichtung = 'PREV' THEN a.SuchFeld END DESC, a.SuchFeld, a.HKZ
+END
+GO

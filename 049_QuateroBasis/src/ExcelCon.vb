@@ -124,8 +124,8 @@ Public Class ExcelCon
                                 ' For these types the cell gets the NumberFormat, and the value
                                 ' goes through NZ with 0 so Excel can apply that format. All other
                                 ' types are written as formatted text.
-                                Case UtilDatentyp.Datum, UtilDatentyp.nummerischganzzahl, UtilDatentyp.nummerischunbestimmt,
-                                    UtilDatentyp.nummerischfestpunkt, UtilDatentyp.Bool, UtilDatentyp.HtmlText
+                                Case UtilDatentyp.TypDate, UtilDatentyp.TypInteger, UtilDatentyp.TypDouble,
+                                    UtilDatentyp.TypDecimal
                                     Dim c = xCell.Cells(iRow, ColumnIdx + 1)
                                     c.NumberFormat = FeldFormat.FormatString
                                     CellValue = UtilDouble.NZ(CellValue, 0)

@@ -16,7 +16,7 @@ Public Class ExcelConFeldFormat
     ''' that does not parse, comes back unchanged.
     ''' </summary>
     Public Function GetFormattetText(ByVal Value As String)
-        If m_FormatType = Datentypen.UtilDatentyp.Numerischer_Datentyp Then
+        If m_FormatType = Datentypen.UtilDatentyp.TypDouble Then
             If IsNumeric(Value) Then
                 Return Format(CDbl(Value), m_FormatString)
             ElseIf Datentypen.UtilString.IsStringLeer(Value) Then
@@ -24,7 +24,7 @@ Public Class ExcelConFeldFormat
             End If
             Return Value
 
-        ElseIf m_FormatType = Datentypen.UtilDatentyp.Datum_Datentyp Then
+        ElseIf m_FormatType = Datentypen.UtilDatentyp.TypDate Then
             If IsDate(Value) Then
                 Return Format(CDate(Value), m_FormatString)
             End If

@@ -12,14 +12,14 @@ Public Class Globals
 
     Private Const m_PROGRAMM_VERSION As Double = 2021.015                 ' Basis hochzählen
 
-    Public ReadOnly Property VersionDatum As Date Implements IGlobals.VersionDatum
+    Public ReadOnly Property VersionDatum As Date
         Get
             Return m_VERSION_DATUM
         End Get
     End Property
     Private Const m_VERSION_DATUM As Date = #10/13/2021#
 
-    Public ReadOnly Property ProgrammVersion() As Double Implements IGlobals.ProgrammVersion
+    Public ReadOnly Property ProgrammVersion() As Double
         Get
             Return m_PROGRAMM_VERSION
         End Get
@@ -57,31 +57,31 @@ Public Class Globals
         End Get
     End Property
 
-    Public Function InMwStAbweichendZeitraum(ByVal D As Date) As Boolean Implements IGlobals.InMwStAbweichendZeitraum
+    Public Function InMwStAbweichendZeitraum(ByVal D As Date) As Boolean
         ' Both ends are inclusive. When neither date is set, both default to 01.01.1900, so only
         ' that day falls in the period.
         Return MwstAbweichend_Ab <= D AndAlso D <= MwstAbweichend_Bis
     End Function
 
-    Public ReadOnly Property MwstAbweichend_Aktiv() As Boolean Implements IGlobals.MwstAbweichend_Aktiv
+    Public ReadOnly Property MwstAbweichend_Aktiv() As Boolean
         Get
             Return VorgabeBool.GetVorgabewert("MwstAbweichend_Aktiv", False)
         End Get
     End Property
 
-    Public ReadOnly Property MwstAbweichend_Ab() As Date Implements IGlobals.MwstAbweichend_Ab
+    Public ReadOnly Property MwstAbweichend_Ab() As Date
         Get
             Return VorgabeStr.GetVorgabewert("MwstAbweichend_Ab", New Date(1900, 1, 1))
         End Get
     End Property
 
-    Public ReadOnly Property MwstAbweichend_Bis() As Date Implements IGlobals.MwstAbweichend_Bis
+    Public ReadOnly Property MwstAbweichend_Bis() As Date
         Get
             Return VorgabeStr.GetVorgabewert("MwstAbweichend_Bis", New Date(1900, 1, 1))
         End Get
     End Property
 
-    Public ReadOnly Property MwstAbweichend_VollSatz() As Double Implements IGlobals.MwstAbweichend_VollSatz
+    Public ReadOnly Property MwstAbweichend_VollSatz() As Double
         Get
             ' Val only accepts a dot as decimal separator, so a stored "16,5" becomes "16.5" and
             ' then 16.5. Text that is not a number yields 0.
@@ -89,7 +89,7 @@ Public Class Globals
         End Get
     End Property
 
-    Public ReadOnly Property MwstAbweichend_HalbSatz() As Double Implements IGlobals.MwstAbweichend_HalbSatz
+    Public ReadOnly Property MwstAbweichend_HalbSatz() As Double
         Get
             Return Val(Replace(VorgabeStr.GetVorgabewert("MwstAbweichend_Halb", "5"), ",", "."))
         End Get
@@ -100,7 +100,7 @@ Public Class Globals
     ''' it is switched on, today lies in the period and the override rate is not empty by NumLeer.
     ''' Otherwise the normal MwSt_halb rate is used.
     ''' </summary>
-    Public ReadOnly Property MwstHalbFaktor() As Double Implements IGlobals.MwstHalbFaktor
+    Public ReadOnly Property MwstHalbFaktor() As Double
         Get
             ' Beginnend ab dem 01.07.2020 bis 31.12.2020 wird der Mehrwertsteuersatz kurzfristig um 3 Prozentpunkte gesenkt. Grundlage für die Ermittlung der Senkung sind, wie im Umsatzsteuergesetz vorgesehen, tatsächlich die Bruttoentgelte der betreffenden Lieferung oder Leistung.
             ' Jeweils in der 2019er MwSt, ab 2021 ändern. Erst wieder wg. Corona, den ALTEN 7% Hauptsatz setzen.
@@ -112,7 +112,7 @@ Public Class Globals
             End If
         End Get
     End Property
-    Public ReadOnly Property MwstHalbSatz() As Double Implements IGlobals.MwstHalbSatz
+    Public ReadOnly Property MwstHalbSatz() As Double
         Get
             ' Unlike MwstHalbFaktor this uses And, so the period dates are read even when the
             ' override is off. The result is the same.
@@ -126,7 +126,7 @@ Public Class Globals
     ''' <summary>
     ''' Ignores any deviating period and always returns the regular rate in percent.
     ''' </summary>
-    Public ReadOnly Property MwstHalbSatz_Normal() As Double Implements IGlobals.MwstHalbSatz_Normal
+    Public ReadOnly Property MwstHalbSatz_Normal() As Double
         Get
             Return Val(Replace(VorgabeStr.GetVorgabewert("MwSt_halb", "7"), ",", "."))
         End Get
@@ -134,7 +134,7 @@ Public Class Globals
     ''' <summary>
     ''' Same rule as MwstHalbFaktor for the full rate. A rate of 16 gives 0.16.
     ''' </summary>
-    Public ReadOnly Property MwstVollFaktor() As Double Implements IGlobals.MwstVollFaktor
+    Public ReadOnly Property MwstVollFaktor() As Double
         Get
             If MwstAbweichend_Aktiv And InMwStAbweichendZeitraum(Today) AndAlso Not UtilDouble.NumLeer(MwstAbweichend_VollSatz) Then
                 Return MwstAbweichend_VollSatz / 100
@@ -143,7 +143,7 @@ Public Class Globals
             End If
         End Get
     End Property
-    Public ReadOnly Property MwstVollSatz() As Double Implements IGlobals.MwstVollSatz
+    Public ReadOnly Property MwstVollSatz() As Double
         Get
             If MwstAbweichend_Aktiv And InMwStAbweichendZeitraum(Today) AndAlso Not UtilDouble.NumLeer(MwstAbweichend_VollSatz) Then
                 Return MwstAbweichend_VollSatz
@@ -152,7 +152,7 @@ Public Class Globals
             End If
         End Get
     End Property
-    Public ReadOnly Property MwstVollSatz_Normal() As Double Implements IGlobals.MwstVollSatz_Normal
+    Public ReadOnly Property MwstVollSatz_Normal() As Double
         Get
             Return Val(Replace(VorgabeStr.GetVorgabewert("MwSt_voll", "19"), ",", "."))
         End Get
@@ -161,7 +161,7 @@ Public Class Globals
 #Region "Klarpris"
     Private Const cKey_FirmenNrKlarpris As String = "FirmenNr_Klarpris"
 
-    Public Property FirmenNr_Klarpris() As String Implements IGlobals.FirmenNr_Klarpris
+    Public Property FirmenNr_Klarpris() As String
         Get
             ' Falls back to this company number when no setting is stored.
             Return VorgabeStr.GetVorgabewert(cKey_FirmenNrKlarpris, "900104")
@@ -171,7 +171,7 @@ Public Class Globals
         End Set
     End Property
 
-    Public Function IsKlarprisHKZ(ByVal AHKZ As String) As Boolean Implements IGlobals.IsKlarprisHKZ
+    Public Function IsKlarprisHKZ(ByVal AHKZ As String) As Boolean
         Dim ds As DataSet
         Try
             ' Only non-empty codes of at most 4 characters are looked up. Anything else returns
@@ -190,30 +190,30 @@ Public Class Globals
     End Function
 #End Region
 
-    Public ReadOnly Property LabelMemoMeister() As String Implements IGlobals.LabelMemoMeister
+    Public ReadOnly Property LabelMemoMeister() As String
         Get
             Return "MemoMeister"
         End Get
     End Property
 
-    Public ReadOnly Property LabelCraftnote() As String Implements IGlobals.LabelCraftnote
+    Public ReadOnly Property LabelCraftnote() As String
         Get
             Return "Craftnote"
         End Get
     End Property
 
-    Public ReadOnly Property MemoMeisterAktiv As Boolean Implements IGlobals.MemoMeisterAktiv
+    Public ReadOnly Property MemoMeisterAktiv As Boolean
         Get
             Return VorgabeBool.GetVorgabewert("MemoMeisterAktiv", False)
         End Get
     End Property
-    Public ReadOnly Property MemoMeisterLoggedIn As Boolean Implements IGlobals.MemoMeisterLoggedIn
+    Public ReadOnly Property MemoMeisterLoggedIn As Boolean
         Get
             Return VorgabeBool.GetVorgabewert("MemoMeisterLoggedIn", False)
         End Get
     End Property
 
-    Public ReadOnly Property CraftnoteEinstellungenGlobal As Boolean Implements IGlobals.CraftnoteEinstellungenGlobal
+    Public ReadOnly Property CraftnoteEinstellungenGlobal As Boolean
         Get
             ' The numeric setting converts to Boolean, so any non-zero value means the global
             ' settings apply.
@@ -222,7 +222,7 @@ Public Class Globals
     End Property
 
     Private Const cCraftnoteAktiv As String = "CraftnoteAktiv"
-    Public ReadOnly Property CraftnoteAktiv As Boolean Implements IGlobals.CraftnoteAktiv
+    Public ReadOnly Property CraftnoteAktiv As Boolean
         Get
             ' With global settings the shared setting decides. Otherwise a per-user registry value
             ' takes precedence, and "nix" marks that no registry value exists, so the shared
@@ -240,7 +240,7 @@ Public Class Globals
     End Property
 
 
-    Public ReadOnly Property DigitaleProjektmappeAktiv() As Boolean Implements IGlobals.DigitaleProjektmappeAktiv
+    Public ReadOnly Property DigitaleProjektmappeAktiv() As Boolean
         Get
             ' True as soon as either of the two apps is registered.
             Return Registrierung.MemoMeisterRegistriert(Nothing) OrElse Registrierung.CraftnoteRegistriert(Nothing)
@@ -248,7 +248,7 @@ Public Class Globals
 
     End Property
 
-    Public ReadOnly Property MemoioAktiv As Boolean Implements IGlobals.MemoioAktiv
+    Public ReadOnly Property MemoioAktiv As Boolean
         Get
             Return VorgabeBool.GetVorgabewert("MemoioAktiv", False)
         End Get

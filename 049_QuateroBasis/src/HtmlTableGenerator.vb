@@ -1,5 +1,6 @@
 Imports System.Net
 Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datentypen.UtilString
 
 Public Class HtmlTableGenerator
 

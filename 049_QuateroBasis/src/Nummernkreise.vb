@@ -1,5 +1,6 @@
 Imports System.Data.SqlClient
 Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datentypen.UtilString
 Imports Quatero.Basis.Datenbank
 Imports Quatero.Basis.Forms
 Imports Quatero.Basis.Vorgaben

@@ -4,6 +4,7 @@ Imports Quatero.Basis.Datentypen
 Imports System.IO
 Imports Access = Microsoft.Office.Interop.Access
 Imports Quatero.Basis.IxmeTo
+Imports Quatero.Basis.IxmeTo.UtilDienst
 Public Class ProgPfad
     Implements Quatero.Basis.Datentypen.IProgPfad
 
@@ -47,21 +48,20 @@ Public Class ProgPfad
     End Sub
     Public Property LokalerPfad As String Implements IProgPfad.LokalerPfad
     Public Property DatenPfad As String Implements IProgPfad.DatenPfad
-    ReadOnly Property CFGPfad As String Implements IProgPfad.CFGPfad
+    ReadOnly Property CFGPfad As String
         Get
             Return DatenPfad & "CFG\"
         End Get
     End Property
 
-    ReadOnly Property WebServiceTempPfad As String Implements IProgPfad.WebServiceTempPfad
+    ReadOnly Property WebServiceTempPfad As String
         Get
             Return LokalerPfad & "wstmp\"
         End Get
     End Property
 
     Function CreateWebServiceTempFilename(Optional ByVal DateinamePrefix As String = "", _
-                       Optional ByVal DateinameSuffix As String = ".tmp") As String _
-                       Implements IProgPfad.CreateWebServiceTempFilename
+                       Optional ByVal DateinameSuffix As String = ".tmp") As String
         ' With prefix "re" and the default suffix, the name is "re", twelve timestamp digits and
         ' ".tmp", placed in LokalerPfad\wstmp\.
         Return WebServiceTempPfad & DateinamePrefix & Format(Date.Now, "yyMMddhhmmss") & DateinameSuffix
@@ -133,7 +133,7 @@ Public Class ProgPfad
 
     Const ZUGFeRDAufruf_Default As String = "quateroZUGFeRD.exe"
 
-    ReadOnly Property ZUGFeRDAufruf As String Implements IProgPfad.ZUGFeRDAufruf
+    ReadOnly Property ZUGFeRDAufruf As String
         Get
             ' A per-user registry value takes precedence over the global default. An empty value
             ' counts as unset.
@@ -146,7 +146,7 @@ Public Class ProgPfad
         End Get
     End Property
 
-    Property ZUGFeRDAufrufGlobal As String Implements IProgPfad.ZUGFeRDAufrufGlobal
+    Property ZUGFeRDAufrufGlobal As String
         Set(value As String)
             VorgabeStr.SaveVorgabewert("ZUGFeRDAufruf", value, ZUGFeRDAufruf_Default)
         End Set
@@ -155,19 +155,19 @@ Public Class ProgPfad
         End Get
     End Property
 
-    Public Sub SetPfade(ByVal E As IEvrovanPfadübergabe) Implements IProgPfad.SetPfade
+    Public Sub SetPfade(ByVal E As IEvrovanPfadübergabe)
         E.LokalerPfad = LokalerPfad
         E.DatenPfad = DatenPfad
     End Sub
-    Public Function GetDateinameAllgemein(ByVal strDateiName As String) As String Implements IProgPfad.GetDateinameAllgemein
+    Public Function GetDateinameAllgemein(ByVal strDateiName As String) As String
         Return Replace(strDateiName, "$Daten$", DatenPfad)
     End Function
-    Public Function MakeDateinameAllgemein(ByVal strDateiName As String) As String Implements IProgPfad.MakeDateinameAllgemein
+    Public Function MakeDateinameAllgemein(ByVal strDateiName As String) As String
         ' This is the reverse of GetDateinameAllgemein. Replace compares case-sensitively by
         ' default, so a path that differs from DatenPfad only in letter case keeps its full form.
         Return Replace(strDateiName, DatenPfad, "$Daten$")
     End Function
-    Public Function GetDestDateinameFromShortcut(ByVal ADateiname As String) As String Implements IProgPfad.GetDestDateinameFromShortcut
+    Public Function GetDestDateinameFromShortcut(ByVal ADateiname As String) As String
         ' Any failure returns an empty string instead of throwing.
         Try
             Dim WScriptShell As Object = CreateObject("WScript.Shell")
@@ -177,7 +177,7 @@ Public Class ProgPfad
             Return ""
         End Try
     End Function
-    Public Function GetMSAccess10Path() As String Implements IProgPfad.GetMSAccess10Path
+    Public Function GetMSAccess10Path() As String
         Using Access2002ApplicationKey As Microsoft.Win32.RegistryKey = _
         Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("Access.Application.10\shell\open\command", False)
             If Access2002ApplicationKey Is Nothing Then

@@ -991,7 +991,7 @@ Public Class Registrierung
         Dim monat As String
         Dim Jahr As String
 
-        tag = Day(LaufzeitBis) Xor &H21
+        tag = DateAndTime.Day(LaufzeitBis) Xor &H21
         monat = Month(LaufzeitBis) Xor &H21
         Jahr = Format(Year(LaufzeitBis) - 2000 Xor &H21, "00")
 

@@ -1,4 +1,5 @@
 Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datentypen.UtilInt
 Imports Quatero.Basis.Datenbank
 
 Public Class ZugriffRecht

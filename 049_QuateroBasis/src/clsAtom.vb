@@ -63,4 +63,16 @@ Public Class clsAtom
         Me.Wert = S
         Me.IsDate = True
     End Sub
+    ''' <summary>
+    ''' For a computed value whose type shows only at run time: stored as the constructor for that
+    ''' type would store it (text, date, otherwise a number).
+    ''' </summary>
+    Public Sub New(ByVal S As Object)
+        Me.Wert = S
+        If TypeOf S Is Date Then
+            Me.IsDate = True
+        ElseIf Not TypeOf S Is String Then
+            Me.blnIsNumeric = True
+        End If
+    End Sub
 End Class

@@ -210,7 +210,7 @@ Public Class clsThunderbirdMail
         '"C:\Program Files\Mozilla Thunderbird 3.1.5\thunderbird.exe"
         strThunderbirdEXE = RegistryStr.GetSetting(RegistrySection.Drucknstellungen, "ThunderbirdEXE")
         If strThunderbirdEXE = "" Then
-            EvrovanMsgBox.Show("In den Vorgaben fehlt die Konfiguration des Thunderbird Programmpfads. Email senden wird abgebrochen.", EvrovanMsgBoxStyle.OkOnly + EvrovanMsgBoxStyle.Critical)
+            EvrovanMsgBox.Show("In den Vorgaben fehlt die Konfiguration des Thunderbird Programmpfads. Email senden wird abgebrochen.", EvrovanMsgBoxStyle.ButtonOKOnly + EvrovanMsgBoxStyle.PictureCritical)
             Return False
         End If
         ' The path is quoted so that spaces in it survive Shell.

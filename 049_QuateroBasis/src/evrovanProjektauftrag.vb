@@ -308,7 +308,7 @@ Public Class evrovanProjektauftrag
     ''' Opens the same connection string on the object for SQL groups 1, 2, 3, 4, 9 and 18.
     ''' </summary>
     Public Shared Sub SetSQLGruppenEVROVANUtil(ByVal o As Object)
-        Dim strConIntern = Quatero.Basis.Registry.RegistryStr.GetSetting(cAuftragAdrGruppe_Lieferadresse, "ODBC_Connect")
+        Dim strConIntern = Quatero.Basis.Registry.RegistryStr.GetSetting(CType(cAuftragAdrGruppe_Lieferadresse, Registry.RegistrySection), "ODBC_Connect")
         Dim strCon = SqlHilf.GetSQLADOString(strConIntern, True)
         ' From here every failing call is skipped, so an object without ConnectList, or a group
         ' that fails, does not stop the others.

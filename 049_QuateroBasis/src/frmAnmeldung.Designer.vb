@@ -60,7 +60,7 @@ Partial Class frmAnmeldung
         Me.btnPwdÄndern.Location = New System.Drawing.Point(359, 53)
         Me.btnPwdÄndern.Name = "btnPwdÄndern"
         Me.btnPwdÄndern.Size = New System.Drawing.Size(64, 19)
-        Me.btnPwdÄndern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standart
+        Me.btnPwdÄndern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPwdÄndern.EvrovanClickOnEnter = False
         Me.btnPwdÄndern.EvrovanImageKey = Nothing
         Me.btnPwdÄndern.TabIndex = 10
@@ -85,7 +85,7 @@ Partial Class frmAnmeldung
         Me.btnAnmelden.Location = New System.Drawing.Point(223, 119)
         Me.btnAnmelden.Name = "btnAnmelden"
         Me.btnAnmelden.Size = New System.Drawing.Size(97, 30)
-        Me.btnAnmelden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standart
+        Me.btnAnmelden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAnmelden.EvrovanClickOnEnter = False
         Me.btnAnmelden.EvrovanImageKey = Nothing
         Me.btnAnmelden.TabIndex = 1
@@ -99,7 +99,7 @@ Partial Class frmAnmeldung
         Me.btnAbbrechen.Location = New System.Drawing.Point(326, 119)
         Me.btnAbbrechen.Name = "btnAbbrechen"
         Me.btnAbbrechen.Size = New System.Drawing.Size(97, 30)
-        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standart
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAbbrechen.EvrovanClickOnEnter = False
         Me.btnAbbrechen.EvrovanImageKey = Nothing
         Me.btnAbbrechen.TabIndex = 2
@@ -178,7 +178,7 @@ Partial Class frmAnmeldung
         Me.txtPasswort.EvrovanDataBoundProzentBox = False
         Me.txtPasswort.EvrovanFormatEnabled = False
         Me.txtPasswort.EvrovanFormatString = "#,##0.00"
-        Me.txtPasswort.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standard0
+        Me.txtPasswort.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtPasswort.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtPasswort.EvrovanOnFocusTextSelected = False
         Me.txtPasswort.EvrovanProzentAusgabeAktivieren = False

@@ -130,7 +130,7 @@ Partial Class frmBanken
         Me.txtBankdatei.EvrovanDataBoundProzentBox = False
         Me.txtBankdatei.EvrovanFormatEnabled = False
         Me.txtBankdatei.EvrovanFormatString = "#,##0.00"
-        Me.txtBankdatei.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AlleZeichen
+        Me.txtBankdatei.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBankdatei.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBankdatei.EvrovanOnFocusTextSelected = False
         Me.txtBankdatei.EvrovanProzentAusgabeAktivieren = False

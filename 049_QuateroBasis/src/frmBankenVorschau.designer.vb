@@ -100,7 +100,7 @@ Partial Class frmBankenVorschau
         Me.grdBanken.EvrovanDGVColsNotInvisible = Nothing
         Me.grdBanken.EvrovanDGVEditColumns = Nothing
         Me.grdBanken.EvrovanDGVRegistryKey = ""
-        Me.grdBanken.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.[Disabled]
+        Me.grdBanken.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdBanken.EvrovanDGVStyle = True
         Me.grdBanken.TabIndex = 0
         '

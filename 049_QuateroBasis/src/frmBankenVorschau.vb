@@ -1,5 +1,5 @@
 Imports Quatero.Basis.Datentypen.UtilString
-Imports Quatero.Basis.DbConnect.SqlConnector
+Imports Quatero.Basis.Datenbank.SqlConnect
 
 Public Class frmBankenVorschau
 

@@ -1,4 +1,4 @@
-Imports Quatero.Basis.DbConnect.SqlConnector
+Imports Quatero.Basis.Datenbank.SqlConnect
 
 Public Class frmBankverbindungAuswahl
 

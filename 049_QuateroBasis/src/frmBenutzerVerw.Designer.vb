@@ -120,7 +120,7 @@ Partial Class frmBenutzerVerw
         Me.txtRessourceID.EvrovanDataBoundProzentBox = False
         Me.txtRessourceID.EvrovanFormatEnabled = False
         Me.txtRessourceID.EvrovanFormatString = "#,##0.00"
-        Me.txtRessourceID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.SetFormat
+        Me.txtRessourceID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRessourceID.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRessourceID.EvrovanOnFocusTextSelected = False
         Me.txtRessourceID.EvrovanProzentAusgabeAktivieren = False
@@ -213,7 +213,7 @@ Partial Class frmBenutzerVerw
         Me.txtNeuesPwdBestätigung.EvrovanDataBoundProzentBox = False
         Me.txtNeuesPwdBestätigung.EvrovanFormatEnabled = False
         Me.txtNeuesPwdBestätigung.EvrovanFormatString = "#,##0.00"
-        Me.txtNeuesPwdBestätigung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.SetFormat
+        Me.txtNeuesPwdBestätigung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtNeuesPwdBestätigung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtNeuesPwdBestätigung.EvrovanOnFocusTextSelected = False
         Me.txtNeuesPwdBestätigung.EvrovanProzentAusgabeAktivieren = False
@@ -243,7 +243,7 @@ Partial Class frmBenutzerVerw
         Me.txtNeuesPwd.EvrovanDataBoundProzentBox = False
         Me.txtNeuesPwd.EvrovanFormatEnabled = False
         Me.txtNeuesPwd.EvrovanFormatString = "#,##0.00"
-        Me.txtNeuesPwd.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.SetFormat
+        Me.txtNeuesPwd.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtNeuesPwd.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtNeuesPwd.EvrovanOnFocusTextSelected = False
         Me.txtNeuesPwd.EvrovanProzentAusgabeAktivieren = False
@@ -273,7 +273,7 @@ Partial Class frmBenutzerVerw
         Me.txtAltesPwd.EvrovanDataBoundProzentBox = False
         Me.txtAltesPwd.EvrovanFormatEnabled = False
         Me.txtAltesPwd.EvrovanFormatString = "#,##0.00"
-        Me.txtAltesPwd.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.SetFormat
+        Me.txtAltesPwd.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtAltesPwd.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAltesPwd.EvrovanOnFocusTextSelected = False
         Me.txtAltesPwd.EvrovanProzentAusgabeAktivieren = False
@@ -383,7 +383,7 @@ Partial Class frmBenutzerVerw
         Me.txtPasswortAnsicht.EvrovanDataBoundProzentBox = False
         Me.txtPasswortAnsicht.EvrovanFormatEnabled = False
         Me.txtPasswortAnsicht.EvrovanFormatString = "#,##0.00"
-        Me.txtPasswortAnsicht.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.SetFormat
+        Me.txtPasswortAnsicht.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtPasswortAnsicht.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtPasswortAnsicht.EvrovanOnFocusTextSelected = False
         Me.txtPasswortAnsicht.EvrovanProzentAusgabeAktivieren = False
@@ -423,7 +423,7 @@ Partial Class frmBenutzerVerw
         Me.txtBezeichnung.EvrovanDataBoundProzentBox = False
         Me.txtBezeichnung.EvrovanFormatEnabled = False
         Me.txtBezeichnung.EvrovanFormatString = "#,##0.00"
-        Me.txtBezeichnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.SetFormat
+        Me.txtBezeichnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBezeichnung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBezeichnung.EvrovanOnFocusTextSelected = False
         Me.txtBezeichnung.EvrovanProzentAusgabeAktivieren = False
@@ -466,7 +466,7 @@ Partial Class frmBenutzerVerw
         Me.grdBenutzer.EvrovanDGVColsNotInvisible = Nothing
         Me.grdBenutzer.EvrovanDGVEditColumns = Nothing
         Me.grdBenutzer.EvrovanDGVRegistryKey = ""
-        Me.grdBenutzer.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Off
+        Me.grdBenutzer.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdBenutzer.EvrovanDGVShowColumnsMenue = False
         Me.grdBenutzer.EvrovanDGVStyle = True
         Me.grdBenutzer.TabIndex = 0

@@ -148,9 +148,9 @@ Public Class frmBenutzerVerw
                 End If
             End If
 
-            If EvrovanMsgBox.Show("Den gewählten Benutzer wirklich löschen?", EvrovanMsgBoxStyle.JaNein, _
+            If EvrovanMsgBox.Show("Den gewählten Benutzer wirklich löschen?", EvrovanMsgBoxStyle.ButtonYesNo, _
                                "Löschen", "Nicht löschen", _
-                               "BenutzerVerw", "BenutzerLöschen") = EvrovanMsgBoxResult.Ja Then
+                               "BenutzerVerw", "BenutzerLöschen") = EvrovanMsgBoxResult.EvrovanYes Then
 
                 ZugriffRecht.DeleteZugriffsRechteFürBenutzer(UtilInt.NZ(Me.txtRessourceID.Text))
 

@@ -94,7 +94,7 @@ Partial Class frmProgLogVorschau
         Me.btnSuche.Location = New System.Drawing.Point(294, 47)
         Me.btnSuche.Name = "btnSuche"
         Me.btnSuche.Size = New System.Drawing.Size(26, 24)
-        Me.btnSuche.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein16x16
+        Me.btnSuche.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSuche.EvrovanClickOnEnter = False
         Me.btnSuche.EvrovanImageKey = "Suchen"
         Me.btnSuche.TabIndex = 6
@@ -108,7 +108,7 @@ Partial Class frmProgLogVorschau
         Me.txtBeschreibung.EvrovanDataBoundProzentBox = False
         Me.txtBeschreibung.EvrovanFormatEnabled = False
         Me.txtBeschreibung.EvrovanFormatString = "#,##0.00"
-        Me.txtBeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtBeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBeschreibung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBeschreibung.EvrovanOnFocusTextSelected = False
         Me.txtBeschreibung.EvrovanProzentAusgabeAktivieren = False
@@ -233,7 +233,7 @@ Partial Class frmProgLogVorschau
         Me.grdVorschau.EvrovanDGVColsNotInvisible = Nothing
         Me.grdVorschau.EvrovanDGVEditColumns = Nothing
         Me.grdVorschau.EvrovanDGVRegistryKey = ""
-        Me.grdVorschau.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.ColOrderAndSortAndWidth
+        Me.grdVorschau.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.grdVorschau.EvrovanDGVStyle = True
         Me.grdVorschau.TabIndex = 0
         '
@@ -248,7 +248,7 @@ Partial Class frmProgLogVorschau
         Me.Name = "frmProgLogVorschau"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.Keins
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.Text = "Programmlog"
         Me.EvrovanGroupBox1.ResumeLayout(False)
         Me.EvrovanGroupBox1.PerformLayout()

@@ -95,7 +95,7 @@ Partial Class frmZugriffRecht
         Me.btnRechteKopieren.Location = New System.Drawing.Point(362, 17)
         Me.btnRechteKopieren.Name = "btnRechteKopieren"
         Me.btnRechteKopieren.Size = New System.Drawing.Size(286, 23)
-        Me.btnRechteKopieren.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normal
+        Me.btnRechteKopieren.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnRechteKopieren.EvrovanClickOnEnter = False
         Me.btnRechteKopieren.EvrovanImageKey = Nothing
         Me.btnRechteKopieren.TabIndex = 6
@@ -115,7 +115,7 @@ Partial Class frmZugriffRecht
         Me.txtDetailbeschreibung.Size = New System.Drawing.Size(307, 370)
         Me.txtDetailbeschreibung.EvrovanFormatEnabled = False
         Me.txtDetailbeschreibung.EvrovanFormatString = "#,##0.00"
-        Me.txtDetailbeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.CurrencyDecimals2
+        Me.txtDetailbeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtDetailbeschreibung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtDetailbeschreibung.TabIndex = 5
         Me.txtDetailbeschreibung.Tag = "ZugriffFelder"
@@ -170,7 +170,7 @@ Partial Class frmZugriffRecht
         Me.grdRechte.EvrovanDGVColsNotInvisible = Nothing
         Me.grdRechte.EvrovanDGVEditColumns = Nothing
         Me.grdRechte.EvrovanDGVRegistryKey = ""
-        Me.grdRechte.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.[Default]
+        Me.grdRechte.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdRechte.EvrovanDGVStyle = True
         Me.grdRechte.TabIndex = 1
         Me.grdRechte.Tag = "ZugriffFelder"

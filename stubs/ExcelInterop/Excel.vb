@@ -1,0 +1,182 @@
+' STAND-IN: MS Excel's application object (Excel can't be had here), with only the members the
+' code calls. A workbook is a grid of cell values: SaveAs writes it as a CSV file (";"-separated,
+' the German Excel default), Workbooks.Open reads one back, and making the application visible
+' saves each unsaved workbook under %TEMP%\Excel\ so that the user can open what was exported.
+' CreateObject("Excel.Application") finds it by its ProgId under Mono.
+Imports System.IO
+
+Namespace Global.Microsoft.Office.Interop.Excel
+
+    <System.Runtime.InteropServices.ProgId("Excel.Application")>
+    Public Class Application
+
+        Public ReadOnly Property Workbooks As New Workbooks
+
+        Public ReadOnly Property ActiveWorkbook As Workbook
+            Get
+                Return Workbooks.Active
+            End Get
+        End Property
+
+        Private m_Visible As Boolean
+        Public Property Visible As Boolean
+            Get
+                Return m_Visible
+            End Get
+            Set(value As Boolean)
+                m_Visible = value
+                If value Then
+                    For Each wb As Workbook In Workbooks.List
+                        If wb.FullName Is Nothing Then
+                            Dim dir As String = Path.Combine(Path.GetTempPath(), "Excel")
+                            Directory.CreateDirectory(dir)
+                            wb.SaveAs(Path.Combine(dir, "Mappe" & (Workbooks.List.IndexOf(wb) + 1) & "_" & Date.Now.ToString("yyyyMMddHHmmss") & ".csv"))
+                        End If
+                    Next
+                End If
+            End Set
+        End Property
+
+    End Class
+
+    Public Class Workbooks
+        Friend ReadOnly List As New List(Of Workbook)
+        Friend Active As Workbook
+
+        Public ReadOnly Property Count As Integer
+            Get
+                Return List.Count
+            End Get
+        End Property
+
+        Public Function Add() As Workbook
+            Active = New Workbook
+            List.Add(Active)
+            Return Active
+        End Function
+
+        Public Function Open(ByVal Filename As String) As Workbook
+            Dim wb As Workbook = Add()
+            Dim r As Integer = 1
+            For Each line As String In File.ReadAllLines(Filename)
+                Dim c As Integer = 1
+                For Each v As String In line.Split(";"c)
+                    If v <> "" Then wb.Sheet.Values(Tuple.Create(r, c)) = v.Trim(""""c).Replace("""""", """")
+                    c += 1
+                Next
+                r += 1
+            Next
+            wb.FullName = Filename
+            Return wb
+        End Function
+    End Class
+
+    Public Class Workbook
+        Friend ReadOnly Sheet As New Worksheet
+        Public Property FullName As String
+
+        Public ReadOnly Property ActiveSheet As Object
+            Get
+                Return Sheet
+            End Get
+        End Property
+
+        Public Sub SaveAs(ByVal Filename As String)
+            Dim rows As Integer = 0, cols As Integer = 0
+            For Each k In Sheet.Values.Keys
+                rows = Math.Max(rows, k.Item1) : cols = Math.Max(cols, k.Item2)
+            Next
+            Using w As New StreamWriter(Filename, False, System.Text.Encoding.UTF8)
+                For r As Integer = 1 To rows
+                    Dim cells As New List(Of String)
+                    For c As Integer = 1 To cols
+                        Dim v As Object = Nothing
+                        Sheet.Values.TryGetValue(Tuple.Create(r, c), v)
+                        Dim s As String = If(v Is Nothing, "", Convert.ToString(v))
+                        If s.IndexOfAny({";"c, """"c, ControlChars.Cr, ControlChars.Lf}) >= 0 Then s = """" & s.Replace("""", """""") & """"
+                        cells.Add(s)
+                    Next
+                    w.WriteLine(String.Join(";", cells))
+                Next
+            End Using
+            FullName = Filename
+        End Sub
+    End Class
+
+    Public Class Worksheet
+        Friend ReadOnly Values As New Dictionary(Of Tuple(Of Integer, Integer), Object)
+        Friend ReadOnly Formats As New Dictionary(Of Tuple(Of Integer, Integer), String)
+        Friend ReadOnly Fonts As New Dictionary(Of Tuple(Of Integer, Integer), Font)
+
+        ''' <summary>A single cell address such as "A1" or "C12".</summary>
+        Public Function Range(ByVal Cell1 As String) As Range
+            Dim letters As String = New String(Cell1.TakeWhile(Function(ch) Char.IsLetter(ch)).ToArray()).ToUpper()
+            Dim col As Integer = 0
+            For Each ch As Char In letters
+                col = col * 26 + (AscW(ch) - AscW("A"c) + 1)
+            Next
+            Return New Range(Me, CInt(Cell1.Substring(letters.Length)), col)
+        End Function
+    End Class
+
+    Public Class Range
+        Private ReadOnly m_Sheet As Worksheet
+        Private ReadOnly m_Key As Tuple(Of Integer, Integer)
+
+        Friend Sub New(ByVal Sheet As Worksheet, ByVal Row As Integer, ByVal Column As Integer)
+            m_Sheet = Sheet
+            m_Key = Tuple.Create(Row, Column)
+        End Sub
+
+        ''' <summary>The cells counted from this range's top left cell, which is Cells(1, 1).</summary>
+        Public ReadOnly Property Cells As Range
+            Get
+                Return Me
+            End Get
+        End Property
+
+        ''' <summary>Reading gives the cell; writing sets its value.</summary>
+        Default Public Property Item(ByVal RowIndex As Integer, ByVal ColumnIndex As Integer) As Object
+            Get
+                Return New Range(m_Sheet, m_Key.Item1 + RowIndex - 1, m_Key.Item2 + ColumnIndex - 1)
+            End Get
+            Set(value As Object)
+                DirectCast(Item(RowIndex, ColumnIndex), Range).Value = value
+            End Set
+        End Property
+
+        Public Property Value As Object
+            Get
+                Dim v As Object = Nothing
+                m_Sheet.Values.TryGetValue(m_Key, v)
+                Return v
+            End Get
+            Set(value As Object)
+                m_Sheet.Values(m_Key) = value
+            End Set
+        End Property
+
+        Public Property NumberFormat As Object
+            Get
+                Dim f As String = Nothing
+                m_Sheet.Formats.TryGetValue(m_Key, f)
+                Return f
+            End Get
+            Set(value As Object)
+                m_Sheet.Formats(m_Key) = CStr(value)
+            End Set
+        End Property
+
+        Public ReadOnly Property Font As Font
+            Get
+                If Not m_Sheet.Fonts.ContainsKey(m_Key) Then m_Sheet.Fonts(m_Key) = New Font
+                Return m_Sheet.Fonts(m_Key)
+            End Get
+        End Property
+    End Class
+
+    Public Class Font
+        Public Property Bold As Object = False
+    End Class
+
+End Namespace
