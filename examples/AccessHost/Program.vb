@@ -1,0 +1,42 @@
+' EXAMPLE of the host's part (the MS Access front end can't be had here). It does what Access does
+' with a part's COM class: creates it by its class name, hands it the Access application (the
+' stand-in of stubs/AccessInterop) and the connection string through the class's own init method,
+' if it has one, and calls the method named on the command line.
+'   mono AccessHost.exe <part.dll> <class> <method> [arguments...]
+'   e.g. mono bin/AccessHost/AccessHost.exe bin/QuateroToolsAccess/Quatero.Tools.Access.dll Quatero.Tools.Access.InteropStart OpenFormUmrechner
+Imports System.Reflection
+
+Module Program
+
+    Function Main(args As String()) As Integer
+        If args.Length < 3 Then
+            Console.Error.WriteLine("AccessHost <part.dll> <class> <method> [arguments...]")
+            Return 2
+        End If
+        Dim teil As Assembly = Assembly.LoadFrom(args(0))
+        AddHandler AppDomain.CurrentDomain.AssemblyResolve,
+            Function(s, e) As Assembly
+                Dim datei = IO.Path.Combine(IO.Path.GetDirectoryName(args(0)), New AssemblyName(e.Name).Name & ".dll")
+                Return If(IO.File.Exists(datei), Assembly.LoadFrom(datei), Nothing)
+            End Function
+        Dim access As Object = CreateObject("Access.Application")
+        Dim klasse As Object = Activator.CreateInstance(teil.GetType(args(1), True))
+        Dim verbindung As String = GetSetting("Evrovan", "Pfade", "ODBC_Connect", "")
+        For Each init In {"Init", "setAccessObject", "setConnectionString"}
+            Dim m As MethodInfo = klasse.GetType.GetMethod(init)
+            If m IsNot Nothing Then
+                m.Invoke(klasse, m.GetParameters.Select(Function(p) If(p.ParameterType Is GetType(String), CObj(verbindung), If(p.IsOptional, p.DefaultValue, access))).ToArray)
+            End If
+        Next
+        Dim ergebnis As Object = CallByName(klasse, args(2), CallType.Method, args.Skip(3).Cast(Of Object).ToArray)
+        If ergebnis IsNot Nothing Then Console.WriteLine(ergebnis)
+        ' Access keeps running while the part's forms are open (on this thread or the parts' own); so does the host.
+        Dim bis As Date = Now.AddSeconds(2)
+        Do While Now < bis OrElse Application.OpenForms.Count > 0
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Loop
+        Return 0
+    End Function
+
+End Module
