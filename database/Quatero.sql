@@ -1371,7 +1371,7 @@ CREATE TABLE Adressenstatistik (
 GO
 -- Tables of other parts that 033 reads: customer service tree (KD_Baum), suppliers (Händler), documents.
 CREATE TABLE KD_Baum (
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Typ] int NULL, [ObjektID] int NULL)
+    [BaumID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [ParentID] int NULL, [Typ] int NULL, [ObjektID] int NULL)
 GO
 CREATE TABLE Händler (
     [Nummer] int NOT NULL PRIMARY KEY, [KundenNummer] int NULL, [NummerBeiLieferant] nvarchar(30) NULL)
@@ -1672,8 +1672,9 @@ CREATE TABLE Artikel_Bilder (
     [HKZ] varchar(4) NULL, [BestellNummer] varchar(15) NULL, [BildTyp] int NULL, [Dateiname] nvarchar(255) NULL)
 GO
 -- The stored article search of ArtikelSuchenStored (087): the search keys against the search field
--- that @IN_SuchArt names ("HKZ+" first when the dealer is given: then key 1 is the HKZ), in the
--- direction of @IN_SuchRichtung (AKT equal, NEXT after, PREV before, RANDOM from the key on), at most
+-- that @IN_SuchArt names ("HKZ+" first when the dealer is given: then key 1 is the HKZ, "*" for
+-- every dealer), in the direction of @IN_SuchRichtung (AKT equal, NEXT after, PREV before, RANDOM
+-- from the key on), at most
 -- @IN_AnzahlArtikel articles, deleted ones left out. Each row carries the article and the
 -- surcharges of its discount group (RabattGruppen of its HKZ and RabattGr).
 CREATE PROCEDURE [dbo].[ArtikelSuchen] @IN_Schlüssel_1 nvarchar(50), @IN_Schlüssel_2 nvarchar(50), @IN_Schlüssel_3 nvarchar(50),
@@ -1704,7 +1705,7 @@ BEGIN
             WHEN 'AlternativeArtikelNr' THEN AlternativeArtikelNr WHEN 'EuroArtikelNr' THEN EuroArtikelNr ELSE BestellNr END AS SuchFeld
           FROM Artikel) a
     LEFT JOIN RabattGruppen r ON r.HKZ = a.HKZ AND r.Nummer = a.RabattGr
-    WHERE ISNULL(a.Gelöscht, 0) = 0 AND (@HKZ IS NULL OR a.HKZ = @HKZ)
+    WHERE ISNULL(a.Gelöscht, 0) = 0 AND (@HKZ IS NULL OR @HKZ = '*' OR a.HKZ = @HKZ)
       AND (ISNULL(@Wert, '') = ''
         OR (@IN_SuchRichtung = 'AKT' AND a.SuchFeld = @Wert)
         OR (@IN_SuchRichtung = 'NEXT' AND a.SuchFeld > @Wert)
@@ -1712,4 +1713,181 @@ BEGIN
         OR (@IN_SuchRichtung = 'RANDOM' AND a.SuchFeld >= @Wert))
     ORDER BY CASE WHEN @IN_SuchRichtung = 'PREV' THEN a.SuchFeld END DESC, a.SuchFeld, a.HKZ
 END
+GO
+
+-- Creditor invoices (081_QuateroKreditorenAllgemein): the tables behind its typed DataSets, with the
+-- columns and types of their TableAdapters.
+
+-- KrediVerw_Buchungen (typed DataSet tblKrediVerw_Buchungen)
+CREATE TABLE [dbo].[KrediVerw_Buchungen] (
+    [ID] BIGINT IDENTITY(1,1) NOT NULL,
+    [RechNr] NVARCHAR(MAX) NOT NULL,
+    [LiefNr] INT NOT NULL,
+    [VorgNr] NVARCHAR(MAX) NOT NULL,
+    [Datum] DATETIME NULL,
+    [Betrag] DECIMAL(18, 2) NOT NULL,
+    [KontoFiBu] NVARCHAR(MAX) NOT NULL,
+    [KontoEvrovan] NVARCHAR(MAX) NOT NULL,
+    [Bemerkung] NVARCHAR(MAX) NULL,
+    [OPBerechnung] BIT NOT NULL,
+    [FiBuGebucht] BIT NOT NULL,
+    [Tag] NVARCHAR(MAX) NULL,
+    [KST] NVARCHAR(MAX) NULL,
+    CONSTRAINT [PK_KrediVerw_Buchungen] PRIMARY KEY ([ID])
+);
+GO
+
+-- KrediVerw_Positionen (typed DataSet tblKrediVerw_Positionen)
+CREATE TABLE [dbo].[KrediVerw_Positionen] (
+    [ID] BIGINT IDENTITY(1,1) NOT NULL,
+    [RechNr] NVARCHAR(20) NOT NULL,
+    [LiefNr] INT NOT NULL,
+    [Positionsnummer] NVARCHAR(MAX) NULL,
+    [Bestellnummer] NVARCHAR(MAX) NULL,
+    [BestellPositionsnummer] NVARCHAR(MAX) NULL,
+    [Positionsnotiz] NVARCHAR(MAX) NULL,
+    [Menge] DECIMAL(18, 4) NULL,
+    [MengeEinheit] NVARCHAR(MAX) NULL,
+    [BruttoPreis] DECIMAL(18, 2) NULL,
+    [BruttoPreisBasisMenge] DECIMAL(18, 4) NULL,
+    [NettoPreis] DECIMAL(18, 2) NULL,
+    [NettoPreisBasisMenge] DECIMAL(18, 4) NULL,
+    [GesamtPositionsBetrag] DECIMAL(18, 2) NULL,
+    [ZuschlagAbschlagText] NVARCHAR(MAX) NULL,
+    [GlobalID] NVARCHAR(MAX) NULL,
+    [VerkäuferArtikelnummer] NVARCHAR(MAX) NULL,
+    [KäuferArtikelnummer] NVARCHAR(MAX) NULL,
+    [ArtikelBezeichnung] NVARCHAR(MAX) NULL,
+    [ArtikelBeschreibung] NVARCHAR(MAX) NULL,
+    CONSTRAINT [PK_KrediVerw_Positionen] PRIMARY KEY ([ID])
+);
+GO
+
+-- KrediVerw_Rechnungen (typed DataSet tblKrediVerw_Rechnungen)
+CREATE TABLE [dbo].[KrediVerw_Rechnungen] (
+    [ID] BIGINT IDENTITY(1,1) NOT NULL,
+    [RechNr] NVARCHAR(255) NOT NULL,
+    [LiefNr] INT NOT NULL,
+    [RechDatum] DATETIME NOT NULL,
+    [ValutaDatum] DATETIME NOT NULL,
+    [BelegNr] NVARCHAR(MAX) NULL,
+    [Bankeinzug] BIT NOT NULL,
+    [SkontoZiel] INT NOT NULL,
+    [ZahlZiel] INT NOT NULL,
+    [SkontoSatz] FLOAT NULL,
+    [Hauswährung] NVARCHAR(MAX) NOT NULL,
+    [Druckwährung] NVARCHAR(MAX) NOT NULL,
+    [Sachbearbeiter] NVARCHAR(MAX) NULL,
+    [FiBuGebucht] BIT NOT NULL,
+    [Konto] NVARCHAR(MAX) NULL,
+    [Kostenstelle] NVARCHAR(MAX) NULL,
+    [UST] DECIMAL(5, 2) NOT NULL,
+    [Kommission] VARCHAR(MAX) NULL,
+    [ZahlungGesperrt] BIT NULL,
+    CONSTRAINT [PK_KrediVerw_Rechnungen] PRIMARY KEY ([RechNr], [LiefNr])
+);
+GO
+
+-- KrediVerw_Temp_KostenBuchen (typed DataSet tblKrediVerw_Temp_KostenBuchen)
+CREATE TABLE [dbo].[KrediVerw_Temp_KostenBuchen] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [RechnerID] NVARCHAR(100) NULL,
+    [Dokument] NVARCHAR(255) NULL,
+    [ProjektArt] NVARCHAR(MAX) NULL,
+    [ProjektNr] NVARCHAR(MAX) NULL,
+    [KST] NVARCHAR(MAX) NULL,
+    [Betrag] DECIMAL(18, 2) NULL,
+    [NettoBetrag] DECIMAL(18, 2) NULL,
+    [Datum] DATETIME NULL,
+    [Bemerkung] NVARCHAR(MAX) NULL,
+    CONSTRAINT [PK_KrediVerw_Temp_KostenBuchen] PRIMARY KEY ([ID])
+);
+GO
+
+-- Order intake (089_QuateroAuftragsannahmeDaten): parked intakes (typed DataSet AuftragsannahmePark),
+-- and the identity column AdressID that its address query RechnungKunde reads.
+-- KT_AuftragsAnnahme_Park (typed DataSet AuftragsannahmePark in 089_QuateroAuftragsannahmeDaten)
+CREATE TABLE [dbo].[KT_AuftragsAnnahme_Park] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [Anlage] DATETIME NULL,
+    [ArbeitsauftragBemerkung] NVARCHAR(MAX) NULL,
+    [KundenNummer] INT NULL,
+    [AusstattungsNummer] INT NULL,
+    [Termin] NVARCHAR(10) NULL,
+    [Zeit] NVARCHAR(10) NULL,
+    [Zeitspanne] NVARCHAR(50) NULL,
+    [Erteilt_Durch] NVARCHAR(30) NULL,
+    [Erteilt_Am] DATETIME NULL,
+    [B_Suchname] NVARCHAR(30) NULL,
+    [B_KundenNummer] INT NULL,
+    [B_Anrede] NVARCHAR(30) NULL,
+    [B_Name1] NVARCHAR(40) NULL,
+    [B_Name2] NVARCHAR(40) NULL,
+    [B_Name3] NVARCHAR(40) NULL,
+    [B_Strasse] NVARCHAR(40) NULL,
+    [B_PLZ] NVARCHAR(6) NULL,
+    [B_Ort] NVARCHAR(40) NULL,
+    [B_Land] NVARCHAR(3) NULL,
+    [B_Telefon] NVARCHAR(80) NULL,
+    [B_Handy] NVARCHAR(80) NULL,
+    [Erteilt_Wie] NVARCHAR(30) NULL,
+    [Name4] TEXT NULL,
+    [Priorität] TINYINT NULL,
+    [Suchname] NVARCHAR(30) NULL,
+    [Gewerk] NVARCHAR(20) NULL,
+    [Status] INT NULL,
+    [Zuständiger] NVARCHAR(50) NULL,
+    [TerminArtID] INT NULL,
+    [Sachbearbeiter] NVARCHAR(50) NULL,
+    CONSTRAINT [PK_KT_AuftragsAnnahme_Park] PRIMARY KEY ([ID])
+);
+GO
+ALTER TABLE [dbo].[Adressen] ADD [AdressID] INT IDENTITY(1,1);
+GO
+-- Stored queries of the SQL query screen (SQLQueryAusführen, 032): one tree node per row, named by
+-- Bezeichnung; SQLText is run as it stands.
+CREATE TABLE System_SQLQuerys (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Bezeichnung] nvarchar(255) NOT NULL,
+    [SQLText] nvarchar(max) NULL,
+    [Ersteller] nvarchar(50) NULL,
+    [Erstelldatum] datetime NULL,
+    [IstGlobal] bit NOT NULL DEFAULT 1)
+GO
+-- The SQL update scripts run on this database and their versions (DBConnect.UpdateDatenbank, 032,
+-- empties it so that all run again; 068 sets versions).
+CREATE TABLE System_SQLScriptVersionen (
+    [ScriptName] nvarchar(255) NOT NULL PRIMARY KEY,
+    [Version] float NULL)
+GO
+
+-- Customer service (014_QuateroKundendienstAllgemein): installations (KDAnlage) and their due
+-- dates (KDFälligkeit), which hang in the tree KD_Baum (address > installation > due dates).
+CREATE TABLE KD_Anlagen (
+    [AnlageID] int NOT NULL PRIMARY KEY,
+    [Bezeichnung] nvarchar(50) NULL, [MakroID] int NULL, [Markiert] bit NULL, [Gesperrt] bit NULL)
+GO
+CREATE TABLE KD_Fälligkeiten (
+    [FälligkeitsID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [BaumID] int NOT NULL, [VertragsID] int NULL, [ZeilenNr] int NULL, [Bezeichnung] nvarchar(255) NULL,
+    [Fälligkeit] datetime NULL, [Intervall] tinyint NULL, [Wartung] bit NULL, [Rechnung] bit NULL)
+GO
+-- KD_GetChildIDsFromBaumID (KDConnect.GetChildIDsFromBaumID): the nodes of type @Typ anywhere
+-- below @BaumID in KD_Baum.
+CREATE PROCEDURE [dbo].[KD_GetChildIDsFromBaumID] @BaumID int, @Typ int
+AS
+BEGIN
+    WITH Teilbaum (BaumID, ParentID, Typ) AS (
+        SELECT BaumID, ParentID, Typ FROM KD_Baum WHERE ParentID = @BaumID
+        UNION ALL
+        SELECT b.BaumID, b.ParentID, b.Typ FROM KD_Baum b INNER JOIN Teilbaum t ON b.ParentID = t.BaumID)
+    SELECT BaumID, ParentID FROM Teilbaum WHERE Typ = @Typ
+END
+GO
+
+-- Program log (Quatero.Basis.ProgLog.Anlegen): one row per logged event of a module, e.g. an
+-- address that was deleted or could not be deleted (AdrConnect.AdrLöschen).
+CREATE TABLE System_ProgLog (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Modul] nvarchar(25) NULL, [Beschreibung] nvarchar(1000) NULL,
+    [Wichtigkeit] int NULL, [Datum] datetime NULL, [Benutzer] int NULL)
 GO

@@ -21,7 +21,7 @@ Public Class KDAusstattungProvider
 
         ' Rows are ordered by ZeilenNr, so the collection keeps the line order of the
         ' installation.
-        tblAusstatt = SqlConnector.GetData("SELECT * FROM [" & GetAusstattungsTableName(nMakroID) & "] WHERE AnlageID=" & nAnlageID & " ORDER BY ZeilenNr")
+        tblAusstatt = KDConnect.SqlConnector.GetData("SELECT * FROM [" & GetAusstattungsTableName(nMakroID) & "] WHERE AnlageID=" & nAnlageID & " ORDER BY ZeilenNr")
 
         If tblAusstatt IsNot Nothing Then
             Dim Ausstatt As KDAusstattung
@@ -105,7 +105,7 @@ Public Class KDAusstattungProvider
         End If
 
         Dim sqlCmd As SqlClient.SqlCommand
-        sqlCmd = SqlConnector.CreateSqlCommand
+        sqlCmd = KDConnect.SqlConnector.CreateSqlCommand
 
         'einfacher komplett in SQL-Code schreiben!
         sqlCmd.CommandText = "INSERT INTO " & GetAusstattungsTableName(nMakroID) & " (AnlageID, ZeilenNr, Bezeichnung, " & _
@@ -141,7 +141,7 @@ Public Class KDAusstattungProvider
             For Each spalte As KDMakroSpalteBase In makroSpalten
                 ' An empty caption is replaced by "undefiniert", on the column object itself as
                 ' well.
-                If IsStringLeer(spalte.Bezeichnung) Then
+                If UtilString.IsStringLeer(spalte.Bezeichnung) Then
                     spalte.Bezeichnung = "undefiniert"
                 End If
                 arrSpalteBezeichnung(iCount) = spalte.Bezeichnung
@@ -151,7 +151,7 @@ Public Class KDAusstattungProvider
 
         ' Reads the columns of this installation's table in physical order (colid), which
         ' nAbFeldIndex counts against.
-        Dim tbl As DataTable = SqlConnector.GetData(" SELECT sysobjects.name As TableName, syscolumns.name As ColumnName " & _
+        Dim tbl As DataTable = KDConnect.SqlConnector.GetData(" SELECT sysobjects.name As TableName, syscolumns.name As ColumnName " & _
           "  FROM sysobjects " & _
           "  JOIN syscolumns ON sysobjects.id = syscolumns.id " & _
           "  JOIN systypes ON syscolumns.xtype=systypes.xtype " & _
@@ -169,7 +169,7 @@ Public Class KDAusstattungProvider
             If iIndex >= nAbFeldIndex Then '//--- 0...ID, 1...Anlage_ID
                 sColumn = UtilString.NZ(row("ColumnName"))
                 If sColumn.ToUpper <> "ROWGUID" Then
-                    If Not IsStringLeer(GetSelectFelderFromAusstattung) Then
+                    If Not UtilString.IsStringLeer(GetSelectFelderFromAusstattung) Then
                         GetSelectFelderFromAusstattung &= ", "
                     End If
                     GetSelectFelderFromAusstattung &= "[" & sColumn & "]"
@@ -270,7 +270,7 @@ Public Class KDAusstattungProvider
             Exit Sub
         End If
 
-        Dim sqlCmd As System.Data.SqlClient.SqlCommand = SqlConnector.CreateSqlCommand
+        Dim sqlCmd As System.Data.SqlClient.SqlCommand = KDConnect.SqlConnector.CreateSqlCommand
 
         ' spalte is placed into the SQL text as it stands and must name a column of this table.
         Dim sql As String = "UPDATE " & GetAusstattungsTableName(makroID) & " SET " & spalte & "=@Wert WHERE AnlageID=@AnlageID AND ZeilenNr=@ZeilenNr"
@@ -312,7 +312,7 @@ Public Class KDAusstattungProvider
         Dim sFieldList As String = "AnlageID, ZeilenNr, Bezeichnung"
         Dim sValueList As String = "@AnlagenID, @ZeilenNr, @Bezeichnung"
 
-        Dim sqlCmd As System.Data.SqlClient.SqlCommand = SqlConnector.CreateSqlCommand
+        Dim sqlCmd As System.Data.SqlClient.SqlCommand = KDConnect.SqlConnector.CreateSqlCommand
         sqlCmd.Parameters.AddWithValue("@AnlagenID", anlagenID)
         sqlCmd.Parameters.AddWithValue("@ZeilenNr", zeilenNr)
         sqlCmd.Parameters.AddWithValue("@Bezeichnung", lValues(0).Wert)
@@ -357,7 +357,7 @@ Public Class KDAusstattungProvider
             sqlCmd.ExecuteNonQuery()
         Catch ex As SqlClient.SqlException
             Dim tbl As DataTable
-            tbl = SqlConnector.GetData("SELECT ZeilenNr FROM [" & KDAusstattungProvider.GetAusstattungsTableName(makroID) & "] WHERE AnlageID=" & anlagenID & " ORDER BY ZeilenNr DESC")
+            tbl = KDConnect.SqlConnector.GetData("SELECT ZeilenNr FROM [" & KDAusstattungProvider.GetAusstattungsTableName(makroID) & "] WHERE AnlageID=" & anlagenID & " ORDER BY ZeilenNr DESC")
             If tbl IsNot Nothing Then
                 Dim row As DataRow = tbl.Rows(0)
                 sqlCmd.Parameters.Item("@ZeilenNr").Value = UtilInt.NZ(row(0)) + 1
@@ -385,7 +385,7 @@ Public Class KDAusstattungProvider
             Exit Sub
         End If
 
-        Dim sqlCmd As System.Data.SqlClient.SqlCommand = SqlConnector.CreateSqlCommand
+        Dim sqlCmd As System.Data.SqlClient.SqlCommand = KDConnect.SqlConnector.CreateSqlCommand
         sqlCmd.CommandText = "DELETE FROM " & GetAusstattungsTableName(makroID) & " WHERE AnlageID=@AnlageID And ZeilenNr=@ZeilenNr"
         sqlCmd.Parameters.AddWithValue("@AnlageID", anlagenID)
         sqlCmd.Parameters.AddWithValue("@ZeilenNr", zeilenNr)

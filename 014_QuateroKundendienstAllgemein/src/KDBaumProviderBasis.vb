@@ -314,7 +314,7 @@ Public Class KDBaumProviderBasis
         ' Returns an address only when the topmost node is an Adresse with an ObjektID. Otherwise
         ' it returns Nothing.
         If Not rootBaum Is Nothing AndAlso rootBaum.Typ = KDObjectTyp.Adresse AndAlso rootBaum.ObjektID > 0 Then
-            Dim oAdr As New Adressen.Allgemein.Adresse(rootBaum.ObjektID, Adressen.Allgemein.AdrGruppe.g_Kunden)
+            Dim oAdr As New Adressen.Allgemein.Adresse(rootBaum.ObjektID, Adressen.Allgemein.AdrGruppe.Kunde)
             oAdr.Nachlesen()
             Return oAdr
         End If
@@ -330,7 +330,7 @@ Public Class KDBaumProviderBasis
         Dim rootBaum As KDBaum = GetAdresseBaumObjectFromBaumID(nBaumID)
 
         If Not rootBaum Is Nothing AndAlso rootBaum.ObjektID > 0 Then
-            Dim oAdr As New Adressen.Allgemein.Adresse(rootBaum.ObjektID, Adressen.Allgemein.AdrGruppe.g_Kunden)
+            Dim oAdr As New Adressen.Allgemein.Adresse(rootBaum.ObjektID, Adressen.Allgemein.AdrGruppe.Kunde)
             oAdr.Nachlesen()
             Return oAdr
         End If
@@ -501,7 +501,7 @@ Public Class KDBaumProviderBasis
             sAdr = "Adresse " & oAdr.Nummer & "-" & UtilString.NZ(oAdr.SuchName) & ": "
         End If
 
-        ProgLog.Anlegen(ProgLog.EvrovanModul.KD_Service, sAdr _
+        ProgLog.Anlegen(ProgLog.EvrovanModul.Kundendienst, sAdr _
                         & "BaumElement vom Typ '" & nTyp.ToString() _
                         & "' mit BaumID '" & nBaumID _
                         & "' und ObjektID '" & nObjektID _
@@ -614,10 +614,10 @@ Public Class KDBaumProviderBasis
                                & sBilderPfad _
                                & "' gefunden!" & ControlChars.CrLf _
                                & "Fortfahren und Bilderpfad löschen?", _
-                               EvrovanMsgBoxStyle.YesNo, _
+                               EvrovanMsgBoxStyle.ButtonYesNo, _
                                "Bilder löschen", "Abbrechen", _
                                "KDBaumLöschen", "BilderLöschenFrage", "Kundendienst" _
-                               ) <> EvrovanMsgBoxResult.Yes Then
+                               ) <> EvrovanMsgBoxResult.EvrovanYes Then
                 ' nicht weitermachen und nicht löschen
                 Return False
             End If

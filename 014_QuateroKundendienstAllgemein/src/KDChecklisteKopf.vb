@@ -23,7 +23,7 @@ Public Class KDChecklisteKopf
     Public Sub Nachlesen()
         Dim dTbl As DataTable
 
-        dTbl = SqlConnector.GetData("SELECT * FROM KD_ChecklistenKopf WHERE CheckListenID=" & Me.CheckListenID)
+        dTbl = KDConnect.SqlConnector.GetData("SELECT * FROM KD_ChecklistenKopf WHERE CheckListenID=" & Me.CheckListenID)
         If dTbl IsNot Nothing Then
             If dTbl.Rows.Count > 0 Then
                 Me.Bezeichnung = UtilString.NZ(dTbl.Rows(0)("Bezeichnung"))
@@ -49,7 +49,7 @@ Public Class KDChecklisteKopf
 
     Private Function GetNeueCheckListenID() As Integer
         ' Next ID is the highest stored ID plus one. For example, a highest ID of 41 gives 42.
-        Return UtilInt.NZ(SqlConnector.DMax("CheckListenID", "KD_ChecklistenKopf", "")) + 1
+        Return UtilInt.NZ(KDConnect.SqlConnector.DMax("CheckListenID", "KD_ChecklistenKopf", "")) + 1
     End Function
 
 
@@ -61,7 +61,7 @@ Public Class KDChecklisteKopf
         If Me.CheckListenID > 0 Then
             Dim SqlCmd As SqlCommand
 
-            SqlCmd = SqlConnector.CreateSqlCommand()
+            SqlCmd = KDConnect.SqlConnector.CreateSqlCommand()
 
             SqlCmd.CommandText = "DELETE FROM KD_CheckListenKopf WHERE CheckListenID=@CheckListenID"
             SqlCmd.Parameters.AddWithValue("@CheckListenID", Me.CheckListenID)
@@ -72,7 +72,7 @@ Public Class KDChecklisteKopf
 
 
     Public Shared Function GetBezeichnungToID(nCheckListenID As Integer)
-        Return UtilString.NZ(SqlConnector.DLookUp("Bezeichnung", "KD_ChecklistenKopf", "CheckListenID=" & nCheckListenID))
+        Return UtilString.NZ(KDConnect.SqlConnector.DLookUp("Bezeichnung", "KD_ChecklistenKopf", "CheckListenID=" & nCheckListenID))
     End Function
 
     ''' <summary>
@@ -80,7 +80,7 @@ Public Class KDChecklisteKopf
     ''' </summary>
     Public Function Exists() As Boolean
         If Me.CheckListenID > 0 Then
-            Return SqlConnector.DCount("CheckListenID", "KD_CheckListenKopf", "CheckListenID=" & Me.CheckListenID) > 0
+            Return KDConnect.SqlConnector.DCount("CheckListenID", "KD_CheckListenKopf", "CheckListenID=" & Me.CheckListenID) > 0
         Else
             Return False
         End If

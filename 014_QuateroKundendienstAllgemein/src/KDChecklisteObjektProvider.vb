@@ -13,7 +13,7 @@ Public Class KDChecklisteObjektProvider
             Dim dRow As DataRow
             Dim kdChkListStand As KDChecklisteObjekt
 
-            dTbL = SqlConnector.GetData("SELECT * FROM [KD_CheckListenObjekte] WHERE CheckListenID=" &
+            dTbL = KDConnect.SqlConnector.GetData("SELECT * FROM [KD_CheckListenObjekte] WHERE CheckListenID=" &
                                         nCheckListenID & " ORDER BY ZeilenNr")
             If dTbL IsNot Nothing Then
                 For Each dRow In dTbL.Rows
@@ -72,7 +72,7 @@ Public Class KDChecklisteObjektProvider
     Public Shared Sub ChecklistenObjekteLöschen(nCheckListenID As Integer)
         If nCheckListenID > 0 Then
             Dim SqlCmd As SqlCommand
-            SqlCmd = SqlConnector.CreateSqlCommand()
+            SqlCmd = KDConnect.SqlConnector.CreateSqlCommand()
 
             SqlCmd.CommandText = "DELETE FROM KD_CheckListenObjekte WHERE CheckListenID=@CheckListenID"
             SqlCmd.Parameters.AddWithValue("@CheckListenID", nCheckListenID)

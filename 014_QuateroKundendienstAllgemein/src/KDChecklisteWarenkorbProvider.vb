@@ -138,7 +138,7 @@ Public Class KDChecklisteWarenkorbProvider
         Dim dRow As DataRow
         Dim kdChkLBaseTex1 As KDChecklistenBasisText
 
-        dTbL = SqlConnector.GetData("SELECT * FROM [KD_CheckListenBasisTexte] WHERE ChecklistenID=" &
+        dTbL = KDConnect.SqlConnector.GetData("SELECT * FROM [KD_CheckListenBasisTexte] WHERE ChecklistenID=" &
                                     nCheckListenID & " ORDER BY ZeilenNr")
         If dTbL IsNot Nothing Then
             For Each dRow In dTbL.Rows

@@ -40,13 +40,13 @@ Public Class KDChecklisteObjekt
     End Function
 
     Private Function GetNeueCheckListenID() As Integer
-        Return UtilInt.NZ(SqlConnector.DMax("CheckListenObjektID", "KD_CheckListenObjekte", "")) + 1
+        Return UtilInt.NZ(KDConnect.SqlConnector.DMax("CheckListenObjektID", "KD_CheckListenObjekte", "")) + 1
     End Function
 
     Private Function GetNeueZeilenNr() As Integer
         ' Line numbers step by 10 within one checklist. For example, a highest ZeilenNr of 30
         ' gives 40.
-        Return 10 + UtilInt.NZ(SqlConnector.DMax("ZeilenNr", "KD_CheckListenObjekte", "CheckListenID=" & Me.CheckListenID))
+        Return 10 + UtilInt.NZ(KDConnect.SqlConnector.DMax("ZeilenNr", "KD_CheckListenObjekte", "CheckListenID=" & Me.CheckListenID))
     End Function
 End Class
 ''' <summary>

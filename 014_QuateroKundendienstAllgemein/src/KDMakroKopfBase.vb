@@ -26,7 +26,7 @@ Public Class KDMakroKopfBase
         If Me.MakroID > 0 Then
             Dim dTbl As DataTable
 
-            dTbl = SqlConnector.GetData("SELECT * FROM KD_MakrosKopf WHERE MakroID=" & Me.MakroID)
+            dTbl = KDConnect.SqlConnector.GetData("SELECT * FROM KD_MakrosKopf WHERE MakroID=" & Me.MakroID)
             If dTbl IsNot Nothing Then
                 If dTbl.Rows.Count > 0 Then
                     Me.Bezeichnung = UtilString.NZ(dTbl.Rows(0)("Bezeichnung"))

@@ -10,7 +10,7 @@ Public Class KDMakroKopfBaseProvider
         Dim kdMakroKopfBasis As New List(Of KDMakroKopfBase)
         Dim dTbl As DataTable
 
-        dTbl = SqlConnector.GetData("SELECT [MakroID], [Bezeichnung], [Icon] FROM KD_MakrosKopf")
+        dTbl = KDConnect.SqlConnector.GetData("SELECT [MakroID], [Bezeichnung], [Icon] FROM KD_MakrosKopf")
 
         If dTbl IsNot Nothing Then
             For Each dRow As DataRow In dTbl.Rows

@@ -120,8 +120,8 @@ Public Class KDRegieProviderBasis
                     "Sollen alle an Regie übergeben werden?"
             ' The second button, "Nicht übergeben", is the default. Any answer other than Yes
             ' aborts before anything is changed.
-            If EvrovanMsgBox.Show(strMessages, EvrovanMsgBoxStyle.YesNo Or EvrovanMsgBoxStyle.DefaultButton2, "Übergeben", "Nicht übergeben", _
-            "KDÜbergabeRegie", "StapelBestätigen", "Regieübergabe") <> EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show(strMessages, EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.DefaultButtonNo, "Übergeben", "Nicht übergeben", _
+            "KDÜbergabeRegie", "StapelBestätigen", "Regieübergabe") <> EvrovanMsgBoxResult.EvrovanYes Then
                 Return False
             End If
         End If
@@ -401,7 +401,7 @@ Public Class KDRegieProviderBasis
 
         ' Standalone installations open the job through an Access macro, and all other modes
         ' go through KDRegieConnect.
-        If ProgrammModus.ProgrammNetModus = ProgrammNetModusTyp.Standalone Then
+        If App.ProgrammModus.ProgrammNetModus = ProgrammNetModusTyp.Standalone Then
             AccessApplication.Run("KleinteileBearbeiten_Termin", VorgangsNr)
         Else
             Dim Progr As New KDRegieConnect

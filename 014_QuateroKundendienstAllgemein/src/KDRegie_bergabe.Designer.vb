@@ -357,7 +357,7 @@ Partial Class KDRegieÜbergabe
         Me.btnFälligNeuDatumAuswählen.Location = New System.Drawing.Point(147, 44)
         Me.btnFälligNeuDatumAuswählen.Name = "btnFälligNeuDatumAuswählen"
         Me.btnFälligNeuDatumAuswählen.Size = New System.Drawing.Size(26, 24)
-        Me.btnFälligNeuDatumAuswählen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SmallAutoSize
+        Me.btnFälligNeuDatumAuswählen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnFälligNeuDatumAuswählen.EvrovanClickOnEnter = False
         Me.btnFälligNeuDatumAuswählen.EvrovanImageKey = "Kalender"
         Me.btnFälligNeuDatumAuswählen.TabIndex = 55
@@ -417,7 +417,7 @@ Partial Class KDRegieÜbergabe
         Me.btnOK.Location = New System.Drawing.Point(488, 281)
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(91, 23)
-        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOK.EvrovanClickOnEnter = False
         Me.btnOK.EvrovanImageKey = Nothing
         Me.btnOK.TabIndex = 4
@@ -430,7 +430,7 @@ Partial Class KDRegieÜbergabe
         Me.btnAbbrechen.Location = New System.Drawing.Point(585, 281)
         Me.btnAbbrechen.Name = "btnAbbrechen"
         Me.btnAbbrechen.Size = New System.Drawing.Size(91, 23)
-        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAbbrechen.EvrovanClickOnEnter = False
         Me.btnAbbrechen.EvrovanImageKey = Nothing
         Me.btnAbbrechen.TabIndex = 5

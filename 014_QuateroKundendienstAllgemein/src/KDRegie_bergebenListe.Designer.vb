@@ -52,7 +52,7 @@ Partial Class KDRegieÜbergebenListe
         Me.btnOK.Location = New System.Drawing.Point(460, 247)
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(91, 23)
-        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Default
+        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOK.EvrovanClickOnEnter = False
         Me.btnOK.EvrovanImageKey = Nothing
         Me.btnOK.TabIndex = 0
@@ -134,7 +134,7 @@ Partial Class KDRegieÜbergebenListe
         Me.grdVorgänge.EvrovanDGVDefaultColumns.Add(EvrovanGridStandardColumn5)
         Me.grdVorgänge.EvrovanDGVEditColumns = Nothing
         Me.grdVorgänge.EvrovanDGVRegistryKey = "KDRegieübergabeList_grdVorgänge"
-        Me.grdVorgänge.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.AsSelect
+        Me.grdVorgänge.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdVorgänge.EvrovanDGVStyle = True
         Me.grdVorgänge.TabIndex = 8
         Me.grdVorgänge.TabStop = False
@@ -147,7 +147,7 @@ Partial Class KDRegieÜbergebenListe
         Me.btnVorgangAnzeigen.Location = New System.Drawing.Point(412, 7)
         Me.btnVorgangAnzeigen.Name = "btnVorgangAnzeigen"
         Me.btnVorgangAnzeigen.Size = New System.Drawing.Size(139, 32)
-        Me.btnVorgangAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Default
+        Me.btnVorgangAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnVorgangAnzeigen.EvrovanClickOnEnter = False
         Me.btnVorgangAnzeigen.EvrovanImageKey = "Regie"
         Me.btnVorgangAnzeigen.TabIndex = 40

@@ -157,7 +157,7 @@ Partial Class KDSuche
         Me.grdSuche.EvrovanDGVEditColumns = Nothing
         Me.grdSuche.EvrovanDGVEnableFilter = True
         Me.grdSuche.EvrovanDGVRegistryKey = "KDgrdAusstattSuchen"
-        Me.grdSuche.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Keine
+        Me.grdSuche.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdSuche.TabIndex = 3
         '
         'bNavErgebnis
@@ -217,7 +217,7 @@ Partial Class KDSuche
         Me.btnAnlegen.Location = New System.Drawing.Point(376, 8)
         Me.btnAnlegen.Name = "btnAnlegen"
         Me.btnAnlegen.Size = New System.Drawing.Size(26, 24)
-        Me.btnAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAnlegen.EvrovanClickOnEnter = False
         Me.btnAnlegen.EvrovanImageKey = "Plus"
         Me.btnAnlegen.TabIndex = 15
@@ -231,7 +231,7 @@ Partial Class KDSuche
         Me.btnSuchen.Location = New System.Drawing.Point(350, 8)
         Me.btnSuchen.Name = "btnSuchen"
         Me.btnSuchen.Size = New System.Drawing.Size(26, 24)
-        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSuchen.EvrovanClickOnEnter = False
         Me.btnSuchen.EvrovanImageKey = "Suchen"
         Me.btnSuchen.TabIndex = 16
@@ -313,7 +313,7 @@ Partial Class KDSuche
         Me.ShowInTaskbar = False
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.Keine
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.Text = "Ausstattung finden"
         Me.TopMost = True
         CType(Me.grdSuche, System.ComponentModel.ISupportInitialize).EndInit()

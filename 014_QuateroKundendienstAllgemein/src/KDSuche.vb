@@ -102,7 +102,7 @@ Public Class KDSuche
                             m_KDAnlage.LoadAnlageAdresse()
                         Else
                             m_KDAnlage.AnlageID = 0
-                            m_KDAnlage.AnlageAdresse = New Adresse(UtilInt.NZ(grdSuche.SelectedRows(i).Cells("AdrNummer").Value), AdrGruppe.Adressen)
+                            m_KDAnlage.AnlageAdresse = New Adresse(UtilInt.NZ(grdSuche.SelectedRows(i).Cells("AdrNummer").Value), AdrGruppe.Kunde)
                             m_KDAnlage.AnlageAdresse.Nachlesen()
                         End If
                         m_KDAnlagen.Add(m_KDAnlage)
@@ -118,7 +118,7 @@ Public Class KDSuche
                         m_KDAnlage.LoadAnlageAdresse()
                     Else
                         m_KDAnlage.AnlageID = 0
-                        m_KDAnlage.AnlageAdresse = New Adresse(UtilInt.NZ(grdSuche.SelectedRows(0).Cells("AdrNummer").Value), AdrGruppe.Adressen)
+                        m_KDAnlage.AnlageAdresse = New Adresse(UtilInt.NZ(grdSuche.SelectedRows(0).Cells("AdrNummer").Value), AdrGruppe.Kunde)
                         m_KDAnlage.AnlageAdresse.Nachlesen()
                     End If
                 End If
@@ -162,10 +162,10 @@ Public Class KDSuche
 
             ' Returns 0 when no address was created; the form still closes, and m_KDAnlage keeps
             ' its previous value.
-            Dim AdrNummer As Integer = CInt(App.AccessApplication.Run("TpAdresseAnlegen", AdrGruppe.Adressen, , , , , , , , , , , , , , , , , , , , , , , , , , , , ,))
+            Dim AdrNummer As Integer = CInt(App.AccessApplication.Run("TpAdresseAnlegen", AdrGruppe.Kunde))
 
             If AdrNummer <> 0 Then
-                Dim KDAdresse As New Adresse(AdrNummer, AdrGruppe.Adressen)
+                Dim KDAdresse As New Adresse(AdrNummer, AdrGruppe.Kunde)
                 KDAdresse.Nachlesen()
 
                 m_KDAnlage = New KDAnlage
@@ -175,7 +175,7 @@ Public Class KDSuche
             Me.Close()
         Else
             ' Asynchronous path: the form stays minimized until AdresseAngelegtCallback is called.
-            AdrConnect.AdresseAnlegen(AdrGruppe.Adressen, AddressOf AdresseAngelegtCallback)
+            AdrConnect.AdresseAnlegen(AdrGruppe.Kunde, AddressOf AdresseAngelegtCallback)
         End If
 
 
@@ -192,7 +192,7 @@ Public Class KDSuche
 
         ' Nothing means no address was created, so the form is shown again for searching.
         If nAdrNeu IsNot Nothing Then
-            Dim KDAdresse As New Adresse(nAdrNeu.Nummer, AdrGruppe.Adressen)
+            Dim KDAdresse As New Adresse(nAdrNeu.Nummer, AdrGruppe.Kunde)
             KDAdresse.Nachlesen()
 
             m_KDAnlage = New KDAnlage

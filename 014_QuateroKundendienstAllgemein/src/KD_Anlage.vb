@@ -310,7 +310,7 @@ Public Class KDAnlage
         ' A direct hit skips the dialog only when the search word is not empty and exactly one
         ' row with AnlageID above 0 comes back. Every other case falls through to the dialog.
         If Not UtilString.IsStringLeer(SuchWort) Then
-            tbl = KDConnect.DatenSuche(SuchWort, UnterGruppe, AdrConnect.AdrSuchFelderOption.alle)
+            tbl = KDConnect.DatenSuche(SuchWort, UnterGruppe, AdrConnect.AdrSuchFelderOption.NummerSuchnameUndName1)
 
             If tbl.Rows.Count = 1 AndAlso UtilInt.NZ(tbl.Rows(0)("AnlageID")) > 0 Then
                 TmpAnlage = New KDAnlage(CType(tbl.Rows(0)("AnlageID"), Integer))

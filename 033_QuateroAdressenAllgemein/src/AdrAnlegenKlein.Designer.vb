@@ -109,7 +109,7 @@ Partial Class AdrAnlegenKlein
         Me.txtSuchName.EvrovanDataBoundProzentBox = False
         Me.txtSuchName.EvrovanFormatEnabled = False
         Me.txtSuchName.EvrovanFormatString = "#,##0.00"
-        Me.txtSuchName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.UseTypeOfDataBoundItems
+        Me.txtSuchName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSuchName.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSuchName.EvrovanOnFocusTextSelected = False
         Me.txtSuchName.EvrovanProzentAusgabeAktivieren = False
@@ -136,7 +136,7 @@ Partial Class AdrAnlegenKlein
         Me.txtNummer.EvrovanDataBoundProzentBox = False
         Me.txtNummer.EvrovanFormatEnabled = False
         Me.txtNummer.EvrovanFormatString = "#,##0.00"
-        Me.txtNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.UseTypeOfDataBoundItems
+        Me.txtNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtNummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtNummer.EvrovanOnFocusTextSelected = False
         Me.txtNummer.EvrovanProzentAusgabeAktivieren = False
@@ -232,7 +232,7 @@ Partial Class AdrAnlegenKlein
         Me.txtMobil.EvrovanDataBoundProzentBox = False
         Me.txtMobil.EvrovanFormatEnabled = False
         Me.txtMobil.EvrovanFormatString = "#,##0.00"
-        Me.txtMobil.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.UseTypeOfDataBoundItems
+        Me.txtMobil.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMobil.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMobil.EvrovanOnFocusTextSelected = False
         Me.txtMobil.EvrovanProzentAusgabeAktivieren = False
@@ -259,7 +259,7 @@ Partial Class AdrAnlegenKlein
         Me.txtEmail.EvrovanDataBoundProzentBox = False
         Me.txtEmail.EvrovanFormatEnabled = False
         Me.txtEmail.EvrovanFormatString = "#,##0.00"
-        Me.txtEmail.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.UseTypeOfDataBoundItems
+        Me.txtEmail.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtEmail.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtEmail.EvrovanOnFocusTextSelected = False
         Me.txtEmail.EvrovanProzentAusgabeAktivieren = False
@@ -286,7 +286,7 @@ Partial Class AdrAnlegenKlein
         Me.txtFax.EvrovanDataBoundProzentBox = False
         Me.txtFax.EvrovanFormatEnabled = False
         Me.txtFax.EvrovanFormatString = "#,##0.00"
-        Me.txtFax.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.UseTypeOfDataBoundItems
+        Me.txtFax.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFax.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtFax.EvrovanOnFocusTextSelected = False
         Me.txtFax.EvrovanProzentAusgabeAktivieren = False
@@ -313,7 +313,7 @@ Partial Class AdrAnlegenKlein
         Me.txtTelefon.EvrovanDataBoundProzentBox = False
         Me.txtTelefon.EvrovanFormatEnabled = False
         Me.txtTelefon.EvrovanFormatString = "#,##0.00"
-        Me.txtTelefon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.UseTypeOfDataBoundItems
+        Me.txtTelefon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtTelefon.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtTelefon.EvrovanOnFocusTextSelected = False
         Me.txtTelefon.EvrovanProzentAusgabeAktivieren = False
@@ -370,7 +370,7 @@ Partial Class AdrAnlegenKlein
         Me.txtName3.EvrovanDataBoundProzentBox = False
         Me.txtName3.EvrovanFormatEnabled = False
         Me.txtName3.EvrovanFormatString = "#,##0.00"
-        Me.txtName3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.UseTypeOfDataBoundItems
+        Me.txtName3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtName3.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtName3.EvrovanOnFocusTextSelected = False
         Me.txtName3.EvrovanProzentAusgabeAktivieren = False
@@ -393,7 +393,7 @@ Partial Class AdrAnlegenKlein
         Me.btnPLZOrtAuswahl.Location = New System.Drawing.Point(310, 174)
         Me.btnPLZOrtAuswahl.Name = "btnPLZOrtAuswahl"
         Me.btnPLZOrtAuswahl.Size = New System.Drawing.Size(26, 24)
-        Me.btnPLZOrtAuswahl.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SehrKlein
+        Me.btnPLZOrtAuswahl.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnPLZOrtAuswahl.EvrovanClickOnEnter = False
         Me.btnPLZOrtAuswahl.EvrovanImageKey = ""
         Me.btnPLZOrtAuswahl.TabIndex = 27
@@ -407,7 +407,7 @@ Partial Class AdrAnlegenKlein
         Me.btnName1Wechsel.Location = New System.Drawing.Point(310, 44)
         Me.btnName1Wechsel.Name = "btnName1Wechsel"
         Me.btnName1Wechsel.Size = New System.Drawing.Size(26, 24)
-        Me.btnName1Wechsel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SehrKlein
+        Me.btnName1Wechsel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnName1Wechsel.EvrovanClickOnEnter = False
         Me.btnName1Wechsel.EvrovanImageKey = "PfeilRechtsNachLinksBogen"
         Me.btnName1Wechsel.TabIndex = 24
@@ -423,7 +423,7 @@ Partial Class AdrAnlegenKlein
         Me.txtOrt.EvrovanDataBoundProzentBox = False
         Me.txtOrt.EvrovanFormatEnabled = False
         Me.txtOrt.EvrovanFormatString = "#,##0.00"
-        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.UseTypeOfDataBoundItems
+        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtOrt.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtOrt.EvrovanOnFocusTextSelected = False
         Me.txtOrt.EvrovanProzentAusgabeAktivieren = False
@@ -450,7 +450,7 @@ Partial Class AdrAnlegenKlein
         Me.txtPLZ.EvrovanDataBoundProzentBox = False
         Me.txtPLZ.EvrovanFormatEnabled = False
         Me.txtPLZ.EvrovanFormatString = "#,##0.00"
-        Me.txtPLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.UseTypeOfDataBoundItems
+        Me.txtPLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtPLZ.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtPLZ.EvrovanOnFocusTextSelected = False
         Me.txtPLZ.EvrovanProzentAusgabeAktivieren = False
@@ -468,7 +468,7 @@ Partial Class AdrAnlegenKlein
         Me.txtLand.EvrovanDataBoundProzentBox = False
         Me.txtLand.EvrovanFormatEnabled = False
         Me.txtLand.EvrovanFormatString = "#,##0.00"
-        Me.txtLand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.UseTypeOfDataBoundItems
+        Me.txtLand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtLand.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtLand.EvrovanOnFocusTextSelected = False
         Me.txtLand.EvrovanProzentAusgabeAktivieren = False
@@ -496,7 +496,7 @@ Partial Class AdrAnlegenKlein
         Me.txtStraße.EvrovanDataBoundProzentBox = False
         Me.txtStraße.EvrovanFormatEnabled = False
         Me.txtStraße.EvrovanFormatString = "#,##0.00"
-        Me.txtStraße.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.UseTypeOfDataBoundItems
+        Me.txtStraße.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtStraße.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtStraße.EvrovanOnFocusTextSelected = False
         Me.txtStraße.EvrovanProzentAusgabeAktivieren = False
@@ -534,7 +534,7 @@ Partial Class AdrAnlegenKlein
         Me.txtzuHd.EvrovanDataBoundProzentBox = False
         Me.txtzuHd.EvrovanFormatEnabled = False
         Me.txtzuHd.EvrovanFormatString = "#,##0.00"
-        Me.txtzuHd.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.UseTypeOfDataBoundItems
+        Me.txtzuHd.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtzuHd.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtzuHd.EvrovanOnFocusTextSelected = False
         Me.txtzuHd.EvrovanProzentAusgabeAktivieren = False
@@ -561,7 +561,7 @@ Partial Class AdrAnlegenKlein
         Me.txtName2.EvrovanDataBoundProzentBox = False
         Me.txtName2.EvrovanFormatEnabled = False
         Me.txtName2.EvrovanFormatString = "#,##0.00"
-        Me.txtName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.UseTypeOfDataBoundItems
+        Me.txtName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtName2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtName2.EvrovanOnFocusTextSelected = False
         Me.txtName2.EvrovanProzentAusgabeAktivieren = False
@@ -588,7 +588,7 @@ Partial Class AdrAnlegenKlein
         Me.txtName1.EvrovanDataBoundProzentBox = False
         Me.txtName1.EvrovanFormatEnabled = False
         Me.txtName1.EvrovanFormatString = "#,##0.00"
-        Me.txtName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.UseTypeOfDataBoundItems
+        Me.txtName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtName1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtName1.EvrovanOnFocusTextSelected = False
         Me.txtName1.EvrovanProzentAusgabeAktivieren = False
@@ -621,7 +621,7 @@ Partial Class AdrAnlegenKlein
         Me.btnSpeichern.Location = New System.Drawing.Point(452, 381)
         Me.btnSpeichern.Name = "btnSpeichern"
         Me.btnSpeichern.Size = New System.Drawing.Size(106, 24)
-        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSpeichern.EvrovanClickOnEnter = False
         Me.btnSpeichern.EvrovanImageKey = ""
         Me.btnSpeichern.TabIndex = 42
@@ -634,7 +634,7 @@ Partial Class AdrAnlegenKlein
         Me.btnAbbrechen.Location = New System.Drawing.Point(564, 381)
         Me.btnAbbrechen.Name = "btnAbbrechen"
         Me.btnAbbrechen.Size = New System.Drawing.Size(106, 24)
-        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAbbrechen.EvrovanClickOnEnter = False
         Me.btnAbbrechen.EvrovanImageKey = ""
         Me.btnAbbrechen.TabIndex = 43
@@ -656,8 +656,8 @@ Partial Class AdrAnlegenKlein
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.AdressenAllgemein_AdrAnlegenKlein
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.Images
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.AdressenAdresseAnlegen
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.Text = "Adresse anlegen"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()

@@ -223,14 +223,13 @@ Public Class AdrAnlegenKlein
         ' number of AuswahlAdresse.
         If UtilInt.NZ(txtNummer.Text) < Integer.MaxValue AndAlso UtilInt.NZ(txtNummer.Text) > 0 AndAlso _
             EvrovanMsgBox.Show("Nummer wirklich ändern?",
-                     EvrovanMsgBoxStyle.SystemModalAusLizenzAuswahl Or _
-                     EvrovanMsgBoxStyle.OKCancel Or
-                     EvrovanMsgBoxStyle.Information, _
+                     EvrovanMsgBoxStyle.ButtonYesNo Or
+                     EvrovanMsgBoxStyle.PictureInformation, _
                        "Nummer ändern", _
                        "Nicht ändern", _
                        "Adressen", _
                        "Nummer ändern", _
-                       "Hinweis") = EvrovanMsgBoxResult.Yes Then
+                       "Hinweis") = EvrovanMsgBoxResult.EvrovanYes Then
             NummerÄnderung()
         Else
             'Wert zurücksetzen
@@ -391,9 +390,8 @@ Public Class AdrAnlegenKlein
     Private Function CheckSuchName() As Boolean
         If UtilString.IsStringLeer(txtSuchName.Text) Then
             EvrovanMsgBox.Show("Sie müssen einen Suchname angeben.", _
-                            EvrovanMsgBoxStyle.SystemModal Or _
-                            EvrovanMsgBoxStyle.ApplicationModal Or _
-                            EvrovanMsgBoxStyle.Information, _
+                            EvrovanMsgBoxStyle.ButtonOKOnly Or _
+                            EvrovanMsgBoxStyle.PictureInformation, _
                             "Hinweis")
             ' Cursor positionieren
             txtSuchName.Focus()

@@ -401,14 +401,14 @@ Public Class AdrConnect
         ' deleted. The log entry is always written, and the message box only when MeldungAusgeben
         ' is set.
         If AdrLöschenResult.ReturnCode > 0 Then
-            ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, IIf(Gruppe = AdrGruppe.Personal, "Personal", "Adresse") & " " & Nummer & " versucht zu löschen. Fehler:" & AdrLöschenResult.ReturnText, ProgLog.Wichtigkeit.Normal)
+            ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, IIf(Gruppe = AdrGruppe.Personal, "Personal", "Adresse") & " " & Nummer & " versucht zu löschen. Fehler:" & AdrLöschenResult.ReturnText, ProgLog.Wichtigkeit.unkritisch)
             AdrLöschenResult.Gelöscht = False
             If MeldungAusgeben Then
                 MsgBox(AdrLöschenResult.ReturnText & vbCrLf & IIf(Gruppe = AdrGruppe.Personal, "Personal", "Adresse") & " " & CStr(Nummer) & " wurde nicht gelöscht!", MsgBoxStyle.Exclamation, "Hinweis")
             End If
 
         Else
-            ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, IIf(Gruppe = AdrGruppe.Personal, "Personal", "Adresse") & " " & Nummer & " gelöscht. Suchname:" & AdrLöschenResult.AdresseToDelete.SuchName, ProgLog.Wichtigkeit.Normal)
+            ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, IIf(Gruppe = AdrGruppe.Personal, "Personal", "Adresse") & " " & Nummer & " gelöscht. Suchname:" & AdrLöschenResult.AdresseToDelete.SuchName, ProgLog.Wichtigkeit.unkritisch)
             AdrLöschenResult.Gelöscht = True
         End If
         Return AdrLöschenResult

@@ -283,9 +283,9 @@ Partial Public Class AdrErweitertEingrenzung
 
         ' The prompt appears only when a named filter is selected and the save button is enabled.
         If Not UtilString.IsStringLeer(Me.cmbAuswahl.Text) AndAlso Me.btnSpeichern.Enabled Then
-            If EvrovanMsgBox.Show("Änderungen an Eingrenzung speichern?", EvrovanMsgBoxStyle.YesNo, _
+            If EvrovanMsgBox.Show("Änderungen an Eingrenzung speichern?", EvrovanMsgBoxStyle.ButtonYesNo, _
                                "Speichern", "Nicht speichern", _
-                               "AdrErweitertEingr", "FilterSpeichern", "Hinweis") = EvrovanMsgBoxResult.Yes Then
+                               "AdrErweitertEingr", "FilterSpeichern", "Hinweis") = EvrovanMsgBoxResult.EvrovanYes Then
                 Speichern()
             End If
         End If

@@ -109,12 +109,12 @@ Partial Public Class AdrErweitertEingrenzung
         If m_ErweitertFilter Is Nothing Then Return
         Dim Antwort As EvrovanMsgBoxResult
         Antwort = EvrovanMsgBox.Show("Eingrenzung wirklich löschen?", _
-                         EvrovanMsgBoxStyle.Question + EvrovanMsgBoxStyle.YesNo _
-                         + EvrovanMsgBoxStyle.DefaultButton2, _
+                         EvrovanMsgBoxStyle.ButtonYesNo _
+                         + EvrovanMsgBoxStyle.DefaultButtonNo, _
                          "Löschen", "Nicht löschen", _
                          "AdressSuchErweitert", "EingrenzLöschen", "Hinweis")
 
-        If Antwort = EvrovanMsgBoxResult.Yes Then
+        If Antwort = EvrovanMsgBoxResult.EvrovanYes Then
             m_ErweitertFilter.Löschen()
             LoadEingrenzungenAuswahlCombo()
             ' Setting SelectedValue in code does not raise SelectionChangeCommitted, so the fields

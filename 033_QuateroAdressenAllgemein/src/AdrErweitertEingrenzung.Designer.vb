@@ -295,7 +295,7 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichBis6.EvrovanDataBoundProzentBox = False
         Me.txtVergleichBis6.EvrovanFormatEnabled = False
         Me.txtVergleichBis6.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichBis6.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtVergleichBis6.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVergleichBis6.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichBis6.EvrovanOnFocusTextSelected = False
         Me.txtVergleichBis6.EvrovanProzentAusgabeAktivieren = False
@@ -314,7 +314,7 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichVon6.EvrovanDataBoundProzentBox = False
         Me.txtVergleichVon6.EvrovanFormatEnabled = False
         Me.txtVergleichVon6.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichVon6.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtVergleichVon6.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVergleichVon6.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichVon6.EvrovanOnFocusTextSelected = False
         Me.txtVergleichVon6.EvrovanProzentAusgabeAktivieren = False
@@ -343,7 +343,7 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichBis5.EvrovanDataBoundProzentBox = False
         Me.txtVergleichBis5.EvrovanFormatEnabled = False
         Me.txtVergleichBis5.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichBis5.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtVergleichBis5.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVergleichBis5.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichBis5.EvrovanOnFocusTextSelected = False
         Me.txtVergleichBis5.EvrovanProzentAusgabeAktivieren = False
@@ -362,7 +362,7 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichVon5.EvrovanDataBoundProzentBox = False
         Me.txtVergleichVon5.EvrovanFormatEnabled = False
         Me.txtVergleichVon5.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichVon5.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtVergleichVon5.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVergleichVon5.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichVon5.EvrovanOnFocusTextSelected = False
         Me.txtVergleichVon5.EvrovanProzentAusgabeAktivieren = False
@@ -391,7 +391,7 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichBis4.EvrovanDataBoundProzentBox = False
         Me.txtVergleichBis4.EvrovanFormatEnabled = False
         Me.txtVergleichBis4.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichBis4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtVergleichBis4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVergleichBis4.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichBis4.EvrovanOnFocusTextSelected = False
         Me.txtVergleichBis4.EvrovanProzentAusgabeAktivieren = False
@@ -410,7 +410,7 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichVon4.EvrovanDataBoundProzentBox = False
         Me.txtVergleichVon4.EvrovanFormatEnabled = False
         Me.txtVergleichVon4.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichVon4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtVergleichVon4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVergleichVon4.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichVon4.EvrovanOnFocusTextSelected = False
         Me.txtVergleichVon4.EvrovanProzentAusgabeAktivieren = False
@@ -439,7 +439,7 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichBis3.EvrovanDataBoundProzentBox = False
         Me.txtVergleichBis3.EvrovanFormatEnabled = False
         Me.txtVergleichBis3.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichBis3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtVergleichBis3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVergleichBis3.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichBis3.EvrovanOnFocusTextSelected = False
         Me.txtVergleichBis3.EvrovanProzentAusgabeAktivieren = False
@@ -458,7 +458,7 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichVon3.EvrovanDataBoundProzentBox = False
         Me.txtVergleichVon3.EvrovanFormatEnabled = False
         Me.txtVergleichVon3.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichVon3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtVergleichVon3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVergleichVon3.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichVon3.EvrovanOnFocusTextSelected = False
         Me.txtVergleichVon3.EvrovanProzentAusgabeAktivieren = False
@@ -487,7 +487,7 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichBis2.EvrovanDataBoundProzentBox = False
         Me.txtVergleichBis2.EvrovanFormatEnabled = False
         Me.txtVergleichBis2.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichBis2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtVergleichBis2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVergleichBis2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichBis2.EvrovanOnFocusTextSelected = False
         Me.txtVergleichBis2.EvrovanProzentAusgabeAktivieren = False
@@ -506,7 +506,7 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichVon2.EvrovanDataBoundProzentBox = False
         Me.txtVergleichVon2.EvrovanFormatEnabled = False
         Me.txtVergleichVon2.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichVon2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtVergleichVon2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVergleichVon2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichVon2.EvrovanOnFocusTextSelected = False
         Me.txtVergleichVon2.EvrovanProzentAusgabeAktivieren = False
@@ -535,7 +535,7 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichBis1.EvrovanDataBoundProzentBox = False
         Me.txtVergleichBis1.EvrovanFormatEnabled = False
         Me.txtVergleichBis1.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichBis1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtVergleichBis1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVergleichBis1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichBis1.EvrovanOnFocusTextSelected = False
         Me.txtVergleichBis1.EvrovanProzentAusgabeAktivieren = False
@@ -554,7 +554,7 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichVon1.EvrovanDataBoundProzentBox = False
         Me.txtVergleichVon1.EvrovanFormatEnabled = False
         Me.txtVergleichVon1.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichVon1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtVergleichVon1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVergleichVon1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichVon1.EvrovanOnFocusTextSelected = False
         Me.txtVergleichVon1.EvrovanProzentAusgabeAktivieren = False
@@ -618,7 +618,7 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichMit6.EvrovanDataBoundProzentBox = False
         Me.txtVergleichMit6.EvrovanFormatEnabled = False
         Me.txtVergleichMit6.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichMit6.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtVergleichMit6.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVergleichMit6.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichMit6.EvrovanOnFocusTextSelected = False
         Me.txtVergleichMit6.EvrovanProzentAusgabeAktivieren = False
@@ -654,7 +654,7 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichMit5.EvrovanDataBoundProzentBox = False
         Me.txtVergleichMit5.EvrovanFormatEnabled = False
         Me.txtVergleichMit5.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichMit5.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtVergleichMit5.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVergleichMit5.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichMit5.EvrovanOnFocusTextSelected = False
         Me.txtVergleichMit5.EvrovanProzentAusgabeAktivieren = False
@@ -690,7 +690,7 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichMit4.EvrovanDataBoundProzentBox = False
         Me.txtVergleichMit4.EvrovanFormatEnabled = False
         Me.txtVergleichMit4.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichMit4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtVergleichMit4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVergleichMit4.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichMit4.EvrovanOnFocusTextSelected = False
         Me.txtVergleichMit4.EvrovanProzentAusgabeAktivieren = False
@@ -726,7 +726,7 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichMit3.EvrovanDataBoundProzentBox = False
         Me.txtVergleichMit3.EvrovanFormatEnabled = False
         Me.txtVergleichMit3.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichMit3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtVergleichMit3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVergleichMit3.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichMit3.EvrovanOnFocusTextSelected = False
         Me.txtVergleichMit3.EvrovanProzentAusgabeAktivieren = False
@@ -762,7 +762,7 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichMit2.EvrovanDataBoundProzentBox = False
         Me.txtVergleichMit2.EvrovanFormatEnabled = False
         Me.txtVergleichMit2.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichMit2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtVergleichMit2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVergleichMit2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichMit2.EvrovanOnFocusTextSelected = False
         Me.txtVergleichMit2.EvrovanProzentAusgabeAktivieren = False
@@ -798,7 +798,7 @@ Partial Class AdrErweitertEingrenzung
         Me.txtVergleichMit1.EvrovanDataBoundProzentBox = False
         Me.txtVergleichMit1.EvrovanFormatEnabled = False
         Me.txtVergleichMit1.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichMit1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtVergleichMit1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVergleichMit1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichMit1.EvrovanOnFocusTextSelected = False
         Me.txtVergleichMit1.EvrovanProzentAusgabeAktivieren = False
@@ -1096,7 +1096,7 @@ Partial Class AdrErweitertEingrenzung
         Me.txtUmsatzNettoVon.EvrovanDataBoundProzentBox = False
         Me.txtUmsatzNettoVon.EvrovanFormatEnabled = True
         Me.txtUmsatzNettoVon.EvrovanFormatString = "#,##0.00"
-        Me.txtUmsatzNettoVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtUmsatzNettoVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUmsatzNettoVon.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtUmsatzNettoVon.EvrovanOnFocusTextSelected = False
         Me.txtUmsatzNettoVon.EvrovanProzentAusgabeAktivieren = False
@@ -1116,7 +1116,7 @@ Partial Class AdrErweitertEingrenzung
         Me.txtUmsatzNettoBis.EvrovanDataBoundProzentBox = False
         Me.txtUmsatzNettoBis.EvrovanFormatEnabled = True
         Me.txtUmsatzNettoBis.EvrovanFormatString = "#,##0.00"
-        Me.txtUmsatzNettoBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtUmsatzNettoBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUmsatzNettoBis.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtUmsatzNettoBis.EvrovanOnFocusTextSelected = False
         Me.txtUmsatzNettoBis.EvrovanProzentAusgabeAktivieren = False
@@ -1308,7 +1308,7 @@ Partial Class AdrErweitertEingrenzung
         Me.btnSpeichern.Location = New System.Drawing.Point(263, 16)
         Me.btnSpeichern.Name = "btnSpeichern"
         Me.btnSpeichern.Size = New System.Drawing.Size(109, 24)
-        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Narrow
+        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSpeichern.EvrovanClickOnEnter = False
         Me.btnSpeichern.EvrovanImageKey = "Speichern"
         Me.btnSpeichern.TabIndex = 71
@@ -1321,7 +1321,7 @@ Partial Class AdrErweitertEingrenzung
         Me.btnLoeschen.Location = New System.Drawing.Point(231, 16)
         Me.btnLoeschen.Name = "btnLoeschen"
         Me.btnLoeschen.Size = New System.Drawing.Size(26, 24)
-        Me.btnLoeschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Minimum
+        Me.btnLoeschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnLoeschen.EvrovanClickOnEnter = False
         Me.btnLoeschen.EvrovanImageKey = "Minus"
         Me.btnLoeschen.TabIndex = 70
@@ -1333,7 +1333,7 @@ Partial Class AdrErweitertEingrenzung
         Me.btnNeu.Location = New System.Drawing.Point(201, 16)
         Me.btnNeu.Name = "btnNeu"
         Me.btnNeu.Size = New System.Drawing.Size(26, 24)
-        Me.btnNeu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Minimum
+        Me.btnNeu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnNeu.EvrovanClickOnEnter = False
         Me.btnNeu.EvrovanImageKey = "Plus"
         Me.btnNeu.TabIndex = 69

@@ -42,7 +42,7 @@ Partial Class AdrPLZOrt
         Me.btnOK.Location = New System.Drawing.Point(208, 369)
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(95, 23)
-        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.EvrovanButtonNorm
+        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOK.EvrovanClickOnEnter = False
         Me.btnOK.EvrovanImageKey = Nothing
         Me.btnOK.TabIndex = 0
@@ -56,7 +56,7 @@ Partial Class AdrPLZOrt
         Me.btnAbbrechen.Location = New System.Drawing.Point(309, 369)
         Me.btnAbbrechen.Name = "btnAbbrechen"
         Me.btnAbbrechen.Size = New System.Drawing.Size(95, 23)
-        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.EvrovanButtonNorm
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAbbrechen.EvrovanClickOnEnter = False
         Me.btnAbbrechen.EvrovanImageKey = Nothing
         Me.btnAbbrechen.TabIndex = 1
@@ -83,7 +83,7 @@ Partial Class AdrPLZOrt
         Me.grdPLZ.EvrovanDGVColsNotInvisible = Nothing
         Me.grdPLZ.EvrovanDGVEditColumns = Nothing
         Me.grdPLZ.EvrovanDGVRegistryKey = ""
-        Me.grdPLZ.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveOptionSizeLocIgnore
+        Me.grdPLZ.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdPLZ.EvrovanDGVStyle = True
         Me.grdPLZ.TabIndex = 2
         Me.grdPLZ.TabStop = False
@@ -95,7 +95,7 @@ Partial Class AdrPLZOrt
         Me.btnSuchen.Location = New System.Drawing.Point(317, 86)
         Me.btnSuchen.Name = "btnSuchen"
         Me.btnSuchen.Size = New System.Drawing.Size(87, 24)
-        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.EvrovanButtonNorm
+        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnSuchen.EvrovanClickOnEnter = False
         Me.btnSuchen.EvrovanImageKey = "Suchen"
         Me.btnSuchen.TabIndex = 2
@@ -113,7 +113,7 @@ Partial Class AdrPLZOrt
         Me.txtPLZ.EvrovanDataBoundProzentBox = False
         Me.txtPLZ.EvrovanFormatEnabled = False
         Me.txtPLZ.EvrovanFormatString = "#,##0.00"
-        Me.txtPLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanFormatDE
+        Me.txtPLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtPLZ.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtPLZ.EvrovanProzentAusgabeAktivieren = False
         Me.txtPLZ.EvrovanProzentText = "0,00000"
@@ -149,7 +149,7 @@ Partial Class AdrPLZOrt
         Me.txtOrt.EvrovanDataBoundProzentBox = False
         Me.txtOrt.EvrovanFormatEnabled = False
         Me.txtOrt.EvrovanFormatString = "#,##0.00"
-        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanFormatDE
+        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtOrt.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtOrt.EvrovanProzentAusgabeAktivieren = False
         Me.txtOrt.EvrovanProzentText = "0,00000"
@@ -175,7 +175,7 @@ Partial Class AdrPLZOrt
         Me.txtVorwahl.EvrovanDataBoundProzentBox = False
         Me.txtVorwahl.EvrovanFormatEnabled = False
         Me.txtVorwahl.EvrovanFormatString = "#,##0.00"
-        Me.txtVorwahl.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanFormatDE
+        Me.txtVorwahl.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVorwahl.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVorwahl.EvrovanProzentAusgabeAktivieren = False
         Me.txtVorwahl.EvrovanProzentText = "0,00000"
@@ -200,7 +200,7 @@ Partial Class AdrPLZOrt
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormTabWithEnterEnabled = True
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveOptionSizeLoc
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.Text = "Postleitzahl auswählen"
         CType(Me.grdPLZ, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

@@ -38,7 +38,7 @@ Partial Class AdrPLZOrtBearbeiten
         Me.btnSpeichern.Location = New System.Drawing.Point(179, 104)
         Me.btnSpeichern.Name = "btnSpeichern"
         Me.btnSpeichern.Size = New System.Drawing.Size(95, 23)
-        Me.btnSpeichern.EvrovanButtonSize = Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnSpeichern.EvrovanClickOnEnter = False
         Me.btnSpeichern.EvrovanImageKey = Nothing
         Me.btnSpeichern.TabIndex = 0
@@ -52,7 +52,7 @@ Partial Class AdrPLZOrtBearbeiten
         Me.btnAbbrechen.Location = New System.Drawing.Point(280, 104)
         Me.btnAbbrechen.Name = "btnAbbrechen"
         Me.btnAbbrechen.Size = New System.Drawing.Size(95, 23)
-        Me.btnAbbrechen.EvrovanButtonSize = Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAbbrechen.EvrovanClickOnEnter = False
         Me.btnAbbrechen.EvrovanImageKey = Nothing
         Me.btnAbbrechen.TabIndex = 1
@@ -70,7 +70,7 @@ Partial Class AdrPLZOrtBearbeiten
         Me.txtPLZ.EvrovanDataBoundProzentBox = False
         Me.txtPLZ.EvrovanFormatEnabled = False
         Me.txtPLZ.EvrovanFormatString = "#,##0.00"
-        Me.txtPLZ.EvrovanFormatValueTyp = Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.txtPLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtPLZ.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtPLZ.EvrovanProzentAusgabeAktivieren = False
         Me.txtPLZ.EvrovanProzentText = "0,00000"
@@ -106,7 +106,7 @@ Partial Class AdrPLZOrtBearbeiten
         Me.txtOrt.EvrovanDataBoundProzentBox = False
         Me.txtOrt.EvrovanFormatEnabled = False
         Me.txtOrt.EvrovanFormatString = "#,##0.00"
-        Me.txtOrt.EvrovanFormatValueTyp = Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtOrt.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtOrt.EvrovanProzentAusgabeAktivieren = False
         Me.txtOrt.EvrovanProzentText = "0,00000"
@@ -132,7 +132,7 @@ Partial Class AdrPLZOrtBearbeiten
         Me.txtVorwahl.EvrovanDataBoundProzentBox = False
         Me.txtVorwahl.EvrovanFormatEnabled = False
         Me.txtVorwahl.EvrovanFormatString = "#,##0.00"
-        Me.txtVorwahl.EvrovanFormatValueTyp = Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.txtVorwahl.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVorwahl.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVorwahl.EvrovanProzentAusgabeAktivieren = False
         Me.txtVorwahl.EvrovanProzentText = "0,00000"

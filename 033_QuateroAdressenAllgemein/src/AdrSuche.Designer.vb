@@ -135,7 +135,7 @@ Partial Class AdrSuche
         Me.btnAnlegen.Location = New System.Drawing.Point(376, 8)
         Me.btnAnlegen.Name = "btnAnlegen"
         Me.btnAnlegen.Size = New System.Drawing.Size(26, 24)
-        Me.btnAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small_16x16
+        Me.btnAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAnlegen.EvrovanClickOnEnter = False
         Me.btnAnlegen.EvrovanImageKey = "Plus"
         Me.btnAnlegen.TabIndex = 15
@@ -149,7 +149,7 @@ Partial Class AdrSuche
         Me.btnAnlegenKlein.Location = New System.Drawing.Point(402, 8)
         Me.btnAnlegenKlein.Name = "btnAnlegenKlein"
         Me.btnAnlegenKlein.Size = New System.Drawing.Size(26, 24)
-        Me.btnAnlegenKlein.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small_16x16
+        Me.btnAnlegenKlein.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAnlegenKlein.EvrovanClickOnEnter = False
         Me.btnAnlegenKlein.EvrovanImageKey = "AdresseSchnell"
         Me.btnAnlegenKlein.TabIndex = 23
@@ -183,7 +183,7 @@ Partial Class AdrSuche
         Me.btnDeleteFilter.Location = New System.Drawing.Point(527, 8)
         Me.btnDeleteFilter.Name = "btnDeleteFilter"
         Me.btnDeleteFilter.Size = New System.Drawing.Size(26, 24)
-        Me.btnDeleteFilter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small_16x16
+        Me.btnDeleteFilter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnDeleteFilter.EvrovanClickOnEnter = False
         Me.btnDeleteFilter.EvrovanImageKey = "FilterLoeschen"
         Me.btnDeleteFilter.TabIndex = 20
@@ -196,7 +196,7 @@ Partial Class AdrSuche
         Me.btnErweitert.Location = New System.Drawing.Point(428, 8)
         Me.btnErweitert.Name = "btnErweitert"
         Me.btnErweitert.Size = New System.Drawing.Size(100, 24)
-        Me.btnErweitert.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Text
+        Me.btnErweitert.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnErweitert.EvrovanClickOnEnter = False
         Me.btnErweitert.EvrovanImageKey = Nothing
         Me.btnErweitert.TabIndex = 19
@@ -210,7 +210,7 @@ Partial Class AdrSuche
         Me.btnSuchen.Location = New System.Drawing.Point(350, 8)
         Me.btnSuchen.Name = "btnSuchen"
         Me.btnSuchen.Size = New System.Drawing.Size(26, 24)
-        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small_16x16
+        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSuchen.EvrovanClickOnEnter = False
         Me.btnSuchen.EvrovanImageKey = "Suchen"
         Me.btnSuchen.TabIndex = 16
@@ -375,7 +375,7 @@ Partial Class AdrSuche
         Me.grdSuche.EvrovanDGVEditColumns = Nothing
         Me.grdSuche.EvrovanDGVEnableFilter = True
         Me.grdSuche.EvrovanDGVRegistryKey = "grdAdrSuchenDialog"
-        Me.grdSuche.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Auto
+        Me.grdSuche.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdSuche.TabIndex = 3
         '
         'cmbUnterGruppe
@@ -417,8 +417,8 @@ Partial Class AdrSuche
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.AdressFinden_Dialog
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.Auto
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.AdressenAdresseFinden
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.Text = "Adresse finden"
         Me.TopMost = True
         CType(Me.bs, System.ComponentModel.ISupportInitialize).EndInit()

@@ -82,7 +82,7 @@ Public Class AdrSuche
         End If
 
         'Suchen in
-        cmbSuchFelder.SelectedValue = RegistryInt.GetSetting(RegistrySection.PopUpMenuPulldowns, "Suche_FelderOption", AdrConnect.AdrSuchFelderOption.MitSuchname)
+        cmbSuchFelder.SelectedValue = RegistryInt.GetSetting(RegistrySection.PopUpMenuPulldowns, "Suche_FelderOption", AdrConnect.AdrSuchFelderOption.NummerUndSuchname)
 
         ' Datenquelle laden
         Call Suchen()
@@ -184,7 +184,7 @@ Public Class AdrSuche
         End If
 
         ' speichern auswahl Formular Elemente
-        Call RegistryInt.SaveSetting(RegistrySection.PopUpMenuPulldowns, "Suche_FelderOption", cmbSuchFelder.SelectedValue, AdrConnect.AdrSuchFelderOption.MitSuchname)
+        Call RegistryInt.SaveSetting(RegistrySection.PopUpMenuPulldowns, "Suche_FelderOption", cmbSuchFelder.SelectedValue, AdrConnect.AdrSuchFelderOption.NummerUndSuchname)
 
     End Sub
 

@@ -48,7 +48,7 @@ Partial Class AdrTelefon
         Me.txtNummer.EvrovanDataBoundProzentBox = False
         Me.txtNummer.EvrovanFormatEnabled = False
         Me.txtNummer.EvrovanFormatString = "#,##0.00"
-        Me.txtNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.OnLeave
+        Me.txtNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtNummer.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtNummer.EvrovanOnFocusTextSelected = False
         Me.txtNummer.EvrovanProzentAusgabeAktivieren = False
@@ -63,7 +63,7 @@ Partial Class AdrTelefon
         Me.btnAbbrechen.Location = New System.Drawing.Point(12, 69)
         Me.btnAbbrechen.Name = "btnAbbrechen"
         Me.btnAbbrechen.Size = New System.Drawing.Size(75, 23)
-        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAbbrechen.EvrovanClickOnEnter = False
         Me.btnAbbrechen.EvrovanImageKey = Nothing
         Me.btnAbbrechen.TabIndex = 2
@@ -79,7 +79,7 @@ Partial Class AdrTelefon
         Me.btnTelefon.Location = New System.Drawing.Point(208, 69)
         Me.btnTelefon.Name = "btnTelefon"
         Me.btnTelefon.Size = New System.Drawing.Size(100, 24)
-        Me.btnTelefon.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnTelefon.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnTelefon.EvrovanClickOnEnter = False
         Me.btnTelefon.EvrovanImageKey = "Telefon"
         Me.btnTelefon.TabIndex = 3
@@ -95,7 +95,7 @@ Partial Class AdrTelefon
         Me.btnSMS.Location = New System.Drawing.Point(102, 69)
         Me.btnSMS.Name = "btnSMS"
         Me.btnSMS.Size = New System.Drawing.Size(100, 24)
-        Me.btnSMS.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnSMS.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnSMS.EvrovanClickOnEnter = False
         Me.btnSMS.EvrovanImageKey = "Handy"
         Me.btnSMS.TabIndex = 4
@@ -111,7 +111,7 @@ Partial Class AdrTelefon
         Me.btnOptionen.Location = New System.Drawing.Point(208, 38)
         Me.btnOptionen.Name = "btnOptionen"
         Me.btnOptionen.Size = New System.Drawing.Size(100, 24)
-        Me.btnOptionen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnOptionen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOptionen.EvrovanClickOnEnter = False
         Me.btnOptionen.EvrovanImageKey = "Einstellungen"
         Me.btnOptionen.TabIndex = 5

@@ -44,7 +44,7 @@ Partial Class AdrTelefonSMS
         Me.txtSMSText.EvrovanDataBoundProzentBox = False
         Me.txtSMSText.EvrovanFormatEnabled = False
         Me.txtSMSText.EvrovanFormatString = "#,##0.00"
-        Me.txtSMSText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Value1
+        Me.txtSMSText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSMSText.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSMSText.EvrovanOnFocusTextSelected = False
         Me.txtSMSText.EvrovanProzentAusgabeAktivieren = False
@@ -75,7 +75,7 @@ Partial Class AdrTelefonSMS
         Me.txtNummer.EvrovanDataBoundProzentBox = False
         Me.txtNummer.EvrovanFormatEnabled = False
         Me.txtNummer.EvrovanFormatString = "#,##0.00"
-        Me.txtNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Value1
+        Me.txtNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtNummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtNummer.EvrovanOnFocusTextSelected = False
         Me.txtNummer.EvrovanProzentAusgabeAktivieren = False
@@ -95,7 +95,7 @@ Partial Class AdrTelefonSMS
         Me.txtZeichen.EvrovanDataBoundProzentBox = False
         Me.txtZeichen.EvrovanFormatEnabled = False
         Me.txtZeichen.EvrovanFormatString = "#,##0.00"
-        Me.txtZeichen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Value1
+        Me.txtZeichen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtZeichen.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtZeichen.EvrovanOnFocusTextSelected = False
         Me.txtZeichen.EvrovanProzentAusgabeAktivieren = False

@@ -897,13 +897,13 @@ Public Class Adresse
     If nQuallAdr.Nummer <= 0 OrElse Not nQuallAdr.Exists() Then
       ' Cancel (Abbrechen) aborts. Otherwise the settings are opened in the tree that matches the
       ' program mode, and the setting is read again afterwards.
-      If EvrovanMsgBox.Show("Sie haben keine gültige Startadresse zum routen eingetragen.", EvrovanMsgBoxStyle.YesNo + EvrovanMsgBoxStyle.Exclamation + EvrovanMsgBoxStyle.MYesToDefault, "Eintragen", "Abbrechen", "Route anzeigen") = EvrovanMsgBoxResult.Cancel Then Exit Sub
+      If EvrovanMsgBox.Show("Sie haben keine gültige Startadresse zum routen eingetragen.", EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.PictureExclamation + EvrovanMsgBoxStyle.DefaultButtonYes, "Eintragen", "Abbrechen", "Route anzeigen") = EvrovanMsgBoxResult.EvrovanCancel Then Exit Sub
       If (App.ProgrammModus.ProgrammModulModus = ProgrammModulModusTyp.OutlookAddIn) Then
-        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Adressen, "Vorgaben", True, Nothing, VorgabeBaumConfigFile.Vorgaben_Base)
+        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Adressen, "Vorgaben", True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
       ElseIf (App.ProgrammModus.ProgrammModulModus = ProgrammModulModusTyp.InstallerFirmenContact) Then
-        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Adressen, "Vorgaben", True, Nothing, VorgabeBaumConfigFile.Vorgaben_InstallerFirmenContact)
+        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Adressen, "Vorgaben", True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
       ElseIf (App.ProgrammModus.ProgrammModulModus = ProgrammModulModusTyp.FW_Evaluation) Then
-        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Adressen, "Vorgaben", True, Nothing, VorgabeBaumConfigFile.Vorgaben_FW_Evaluation)
+        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Adressen, "Vorgaben", True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
       Else
         VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Adressen, "Vorgaben", True, Nothing)
       End If

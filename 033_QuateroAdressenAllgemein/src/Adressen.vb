@@ -67,6 +67,7 @@ End Enum
 
 Public Enum AdrGruppe
     Alle = -1
+    NichtVorhanden = 0
     Kunde = 1
     Personal = 4
 End Enum

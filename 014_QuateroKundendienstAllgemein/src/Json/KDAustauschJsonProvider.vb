@@ -804,7 +804,7 @@ Public Class KDAustauschJsonProvider
 	End Function
 
 	Private Sub Log(Meldung As String)
-		Me.Log(Meldung, Basis.ProgLog.Wichtigkeit.INFO)
+		Me.Log(Meldung, Basis.ProgLog.Wichtigkeit.unkritisch)
 	End Sub
 
 	Private Sub Log(Meldung As String, Level As Basis.ProgLog.Wichtigkeit)
