@@ -34,7 +34,7 @@ Public Class SchachteinstellungTableLayoutPanel
 #Region " Properties"
 
         Public Property Dirty() As Boolean Implements IFormGestaltungLoadSave.Dirty
-        Property DatenProvider() As clsBaseLLDatenProvider
+        Property DatenProvider() As clsBaseLLDatenProvider Implements IFormGestaltungLoadSave.DatenProvider
 
 #End Region
 
@@ -366,9 +366,9 @@ LocalError:
 
 #Region " Properties "
 
-        Public Property IntellisenseBox As IntellisenseListBox = Nothing
+        Public Property IntellisenseBox As IntellisenseListBox = Nothing Implements IFormGestaltungLoadSave.IntellisenseBox
 
-        Public Property SchachtEinstellungen As clsBaseDruckerSchacht
+        Public Property SchachtEinstellungen As clsBaseDruckerSchacht Implements IFormGestaltungLoadSave.SchachtEinstellungen
 
 #End Region
 

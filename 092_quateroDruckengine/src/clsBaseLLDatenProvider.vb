@@ -1164,11 +1164,11 @@ Public Class clsBaseLLDatenProvider
         Return DefaultPDFDateiname()
     End Function
 
-    Public Overridable Function AusdruckInELOArchivieren(objELO As ELO) As Boolean
+    Public Overridable Function AusdruckInELOArchivieren(objELO As Elo.ELO) As Boolean
         Return False
     End Function
 
-    Public Overridable Function AusdruckInELOArchivieren(objELO As ELO, PDFDateiname As String) As Boolean
+    Public Overridable Function AusdruckInELOArchivieren(objELO As Elo.ELO, PDFDateiname As String) As Boolean
         Return False
     End Function
 

@@ -21,40 +21,6 @@ Partial Public MustInherit Class clsBaseProjektRegieDatenProvider
     Implements IVorgangBuchungsdaten
 
 
-#Region "Enums"
-
-    ''' <summary>
-    ''' VorgangStatus values 60, 70 and 80 enable the combined customer number. FormNummer 90
-    ''' switches the header block order.
-    ''' </summary>
-    Protected Const Z_StundenLohn = 60
-    Protected Const Z_Zuschlag = 70
-    Protected Const Z_ZwischenSumme = 80
-    Protected Const Z_Seitenvorschub = 90
-
-#End Region
-
-#Region "Eigenschaften und Variable"
-
-#Region "Befüllen in erbenden Klasse"
-
-    Public VorgangNr As String
-    Public strSonstKey As String
-    ''' <summary>
-    ''' This field must be assigned before DruckVariablenDefinieren runs, because it is used
-    ''' there without a null check.
-    ''' </summary>
-    Public objFormVariablen As clsProjektRegieDruckerSchacht
-    Public VorgangStatus As Integer, RegieTermin As String, Monteur As String, strBetreff As String
-    Public GesamtDW_VorABRech As TypTeilbetrag, LohnGesamtDW_VorABRech As TypTeilbetrag
-    Public MaterialGesamtDW_VorABRech As TypTeilbetrag
-    Public SonderleistungGesamtDW_VorABRech As TypTeilbetrag, StundenlohnGesamtDW_VorABRech As TypTeilbetrag
-    Public RohstoffAnteilDW As TypTeilbetrag, GesamtDW_NachABRech As TypTeilbetrag, LohnGesamtDW_NachABRech As TypTeilbetrag, FremdGesamtDW_NachABRech As TypTeilbetrag, MaterialGesamtDW_NachABRech As TypTeilbetrag
-
-#End Region
-
-#End Region
-
 #Region "Methoden"
 
     Public Overrides Sub DruckVariablenDefinieren(DatenEmpfänger As IVariablenÜbergabe, DesignModus As Boolean)

@@ -13,19 +13,6 @@ Partial Public MustInherit Class clsBaseProjektRegieDatenProvider
     Inherits clsBaseLLDatenProvider
     Implements IVorgangBuchungsdaten
 
-    ''' <summary>
-    ''' The Z_ values are status codes spaced ten apart. ELOArchivieren selects on AuftragStatus
-    ''' against these constants, so changing a value changes where documents are filed.
-    ''' </summary>
-    Protected Const Z_Tit As Int32 = 10
-    Protected Const Z_Los As Int32 = 20
-    Protected Const Z_Abschnitt As Int32 = 30
-    Protected Const Z_HauptAbschnitt As Int32 = 40
-
-    Protected Const Z_Fremdleistung As Int32 = 50
-    Protected Const Z_StundenLohn As Int32 = 60
-    Protected Const Z_Zuschlag As Int32 = 70
-    Protected Const Z_ZwischenSumme As Int32 = 80
 
     ''' <summary>
     ''' Shadows hides the base class member rather than overriding it. Code that reaches this object
@@ -33,9 +20,6 @@ Partial Public MustInherit Class clsBaseProjektRegieDatenProvider
     ''' </summary>
     Public Shadows VorgangNr As String = ""
     Public Shadows strSonstKey As String = ""
-
-    Private m_dblPaketMenge As Double = 0
-    Private dblLaufendeSumme As Double = 0
 
     ''' <summary>
     ''' Files the printed document in the customer's register. The index fields and the storage

@@ -214,7 +214,7 @@ Partial Public MustInherit Class clsBaseProjektRegieDatenProvider
     ''' This always returns True, whatever data is loaded, so callers cannot use it to find out
     ''' whether such invoices really exist.
     ''' </summary>
-    Public ReadOnly Property ABRechnungenVorhanden As Boolean
+    Public ReadOnly Property ABRechnungenVorhanden As Boolean Implements IVorgangBuchungsdaten.ABRechnungenVorhanden
         Get
             Return True
         End Get

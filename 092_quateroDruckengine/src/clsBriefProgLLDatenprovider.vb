@@ -112,13 +112,13 @@ Public Class clsBriefProgLLDatenprovider
                               & "Dokument wurde nicht archiviert.", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "Quatero Docbox Archivierung")
         Return False
     End Function
-    Public Overrides Function AusdruckInELOArchivieren(objELO As ELO) As Boolean
+    Public Overrides Function AusdruckInELOArchivieren(objELO As Elo.ELO) As Boolean
         Return ELOArchivieren(objELO)
     End Function
-    Public Overrides Function AusdruckInELOArchivieren(objELO As ELO, PDFDateiname As String) As Boolean
+    Public Overrides Function AusdruckInELOArchivieren(objELO As Elo.ELO, PDFDateiname As String) As Boolean
         Return ELOArchivieren(objELO, PDFDateiname)
     End Function
-    Private Function ELOArchivieren(objELO As ELO, Optional PDFDateiname As String = Nothing) As Boolean
+    Private Function ELOArchivieren(objELO As Elo.ELO, Optional PDFDateiname As String = Nothing) As Boolean
         ' With a file path the PDF also goes into the ELO postbox. Without one only the keywording
         ' and filing happen.
         Dim blnPDF As Boolean = IIf(PDFDateiname Is Nothing, False, True)

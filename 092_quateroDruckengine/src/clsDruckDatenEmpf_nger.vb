@@ -25,7 +25,7 @@ Public MustInherit Class clsDruckDatenEmpfänger
     Protected Sub New()
         ' empty,
     End Sub
-    Public MustOverride Sub InitVariablen() Implements IFelderÜbergabe.InitVariablen
+    Public MustOverride Sub InitVariablen() Implements IVariablenÜbergabe.InitVariablen
     Public MustOverride Sub InitFelder() Implements IFelderÜbergabe.InitFelder
 
     Public MustOverride Sub SetField(Fieldname As String, Wert As Double) Implements IFelderÜbergabe.SetField
@@ -49,7 +49,7 @@ Public MustInherit Class clsDruckDatenEmpfänger
     Public MustOverride Sub SetVariable(VariablenName As String, Wert As Boolean, PlatzhalterFürText As String, InListUndLabelAnzeigen As Boolean, PlatzhalterWählbar As Boolean, PlatzhalterFürDateiname As Boolean) Implements IVariablenÜbergabe.SetVariable
     Public MustOverride Sub SetVariable(VariablenName As String, Wert As Image, PlatzhalterFürText As String, InListUndLabelAnzeigen As Boolean, PlatzhalterWählbar As Boolean, PlatzhalterFürDateiname As Boolean) Implements IVariablenÜbergabe.SetVariable
 
-    Public MustOverride Sub SetVariableMitEingabe(VariablenName As String, Wert As String, PlatzhalterFürText As String, PlatzhalterWählbar As Boolean, PlatzhalterFürDateiname As Boolean, DefaultEingabeWert As String, PlatzhalterAbschluß As String) Implements IFelderÜbergabe.SetVariableMitEingabe
+    Public MustOverride Sub SetVariableMitEingabe(VariablenName As String, Wert As String, PlatzhalterFürText As String, PlatzhalterWählbar As Boolean, PlatzhalterFürDateiname As Boolean, DefaultEingabeWert As String, PlatzhalterAbschluß As String) Implements IVariablenÜbergabe.SetVariableMitEingabe
 
     Public Overridable Sub NewPage()
 
@@ -64,11 +64,11 @@ Public MustInherit Class clsDruckDatenEmpfänger
         Return True
     End Function
 
-    Public Overridable Function FieldUsed(FieldName As String) As Boolean
+    Public Overridable Function FieldUsed(FieldName As String) As Boolean Implements IFelderÜbergabe.FieldUsed
         Return True
     End Function
 
-    Public Overridable Function VariableUsed(Name As String) As Boolean
+    Public Overridable Function VariableUsed(Name As String) As Boolean Implements IVariablenÜbergabe.VariableUsed
         Return True
     End Function
 
@@ -106,7 +106,7 @@ Public MustInherit Class clsDruckDatenEmpfänger
     ''' beforehand. New names are inserted, and an existing text is written back only when it
     ''' differs.
     ''' </summary>
-    Public Sub SetHilfetext(Varname As String, Hilfetext As String)
+    Public Sub SetHilfetext(Varname As String, Hilfetext As String) Implements IVariablenÜbergabe.SetHilfetext
         If objDAHilfetexte Is Nothing Then
             objDAHilfetexte = New Druck_Formulartypen_VarFields_HilfeTableAdapter()
             objDTHilfetexte = objDAHilfetexte.GetDataByFormTypID(intFormNummer)
@@ -157,7 +157,7 @@ Public MustInherit Class clsDruckDatenEmpfänger
     ''' The two modes exclude each other. Setting this to True turns form design off, and
     ''' setting it to False turns form design on.
     ''' </summary>
-    Public Property VariablenFürDateinameerzeugung As Boolean
+    Public Property VariablenFürDateinameerzeugung As Boolean Implements IVariablenÜbergabe.VariablenFürDateinameerzeugung
         Get
             Return blnFürDateinameErzeugung
         End Get
@@ -171,7 +171,7 @@ Public MustInherit Class clsDruckDatenEmpfänger
     ''' Setting this to True turns filename generation off; False leaves it unchanged, so both
     ''' modes can end up off.
     ''' </summary>
-    Public Property VariablenFürFormGestaltung As Boolean
+    Public Property VariablenFürFormGestaltung As Boolean Implements IVariablenÜbergabe.VariablenFürFormGestaltung
         Get
             Return blnFürFormGestaltung
         End Get

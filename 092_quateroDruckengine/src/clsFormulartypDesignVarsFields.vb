@@ -230,7 +230,7 @@ Public Class clsFormulartypDesignVarsFields
             Next
             Return strText
         End Function
-        Sub InitVariablen()
+        Sub InitVariablen() Implements IVariablenÜbergabe.InitVariablen
             objCol = New Collection
         End Sub
 

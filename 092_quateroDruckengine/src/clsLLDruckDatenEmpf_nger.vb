@@ -1940,7 +1940,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
         If DatenProvider.EloFrageAntwort <> EvrovanMsgBoxResult.Yes Then Exit Sub
       End If
 
-      Dim objELO As ELO
+      Dim objELO As Elo.ELO
       objELO = New Elo.ELO
       objELO.Starten(Elo.ELO.WindowState.Minimiert)
 
@@ -2029,7 +2029,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
 
   End Sub
 
-  Public Sub VorschauDateiÜberELO_PDFArchivieren(objELO As ELO)
+  Public Sub VorschauDateiÜberELO_PDFArchivieren(objELO As Elo.ELO)
     If Not ELOArchivierungVerfügbar() Then Exit Sub
     If Not DatenProvider.PDFErstellt Then
       blnBeiELOArchivierung = True
@@ -2049,7 +2049,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
   ''' Archives by printing exemplar 1 with the ELO tray settings. ELOEinstellungen is set only for
   ''' the duration of this call.
   ''' </summary>
-  Public Sub VorschauDateiÜberELOPostboxArchivieren(objELO As ELO)
+  Public Sub VorschauDateiÜberELOPostboxArchivieren(objELO As Elo.ELO)
     Me.SchachteinstellungenFürAusdruck.Schachteinstellungen.ELOEinstellungen = True
 
     If Me.SchachteinstellungenFürAusdruck.FindSchachtInfo(1, 1) Then

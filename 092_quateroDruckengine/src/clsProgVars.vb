@@ -496,7 +496,7 @@ Public Class clsProgVars
         ' --- Logische Interns setzen
         WerteLaden()
     End Sub
-    Public Property DebugZiel() As IDebugOutput Implements IDebugOutput.DebugZiel
+    Public Property DebugZiel() As IDebugOutput
         Get
             DebugZiel = m_objDebugZiel
         End Get
@@ -505,13 +505,13 @@ Public Class clsProgVars
         End Set
     End Property
 
-    Public Sub SetDebugLevel(intLevel As Integer) Implements IDebugOutput.SetDebugLevel
+    Public Sub SetDebugLevel(intLevel As Integer)
         m_intAusgabeLevel = intLevel
         ' Persisted in the VB settings store. InitDebug reads it back there, with "1" as the
         ' default.
         SaveSetting("quatero", "Druckengine", "DebugLevel", intLevel)
     End Sub
-    Public Function GetDebugLevel() As Integer Implements IDebugOutput.GetDebugLevel
+    Public Function GetDebugLevel() As Integer
         Return m_intAusgabeLevel
     End Function
 
@@ -519,7 +519,7 @@ Public Class clsProgVars
 
 #End Region '--- LOG-Historie
 
-    Public Sub InitDebug(Optional ByVal FileName As Object = "") Implements IDebugOutput.InitDebug
+    Public Sub InitDebug(Optional ByVal FileName As Object = "")
 
         If FileName = "" Then
             ' Without a name, the log name is derived from the executable path plus ".DBG", inside

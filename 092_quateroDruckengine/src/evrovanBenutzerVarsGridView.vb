@@ -9,8 +9,8 @@ Public Class evrovanBenutzerVarsGridView
 
     Private intFormNummer As Integer
     Private intVorlageNr As Integer
-    Property DatenProvider As clsBaseLLDatenProvider
-    Property Dirty As Boolean
+    Property DatenProvider As clsBaseLLDatenProvider Implements IFormGestaltungLoadSave.DatenProvider
+    Property Dirty As Boolean Implements IFormGestaltungLoadSave.Dirty
 
     Public Function CanSave() As Boolean Implements IFormGestaltungLoadSave.CanSave
         Return True
@@ -80,7 +80,7 @@ Public Class evrovanBenutzerVarsGridView
     ''' <summary>
     ''' Detaches the handlers that LoadDruckForm attaches.
     ''' </summary>
-    Public Sub RemoveEventHandler()
+    Public Sub RemoveEventHandler() Implements IFormGestaltungLoadSave.RemoveEventHandler
         RemoveHandler UserAddedRow, AddressOf SetDirty
         RemoveHandler UserDeletedRow, AddressOf SetDirty
         RemoveHandler Me.CellEndEdit, AddressOf SetDirty
@@ -130,10 +130,10 @@ Public Class evrovanBenutzerVarsGridView
 #Region " Eigenschaften, welche das Steuerelement IFormGestaltungLoadSave implementieren muss "
 
     ''% Inteliisense
-    Property IntellisenseBox As IntellisenseListBox = Nothing
+    Property IntellisenseBox As IntellisenseListBox = Nothing Implements IFormGestaltungLoadSave.IntellisenseBox
 
     ''% Die aktuellen Einstellungen des Schachts, auf welchem das Formular zu drucken ist
-    Property SchachtEinstellungen As clsBaseDruckerSchacht
+    Property SchachtEinstellungen As clsBaseDruckerSchacht Implements IFormGestaltungLoadSave.SchachtEinstellungen
 
 #End Region
 

@@ -21,9 +21,7 @@ Imports Quatero.Basis
 ''' COM entry point for printing. The public Ausgabe methods only queue requests; the work is done
 ''' on a 500 ms WinForms timer on the UI thread.
 ''' </summary>
-<Guid("97f1ffc3-2064-42f9-a917-799acec90a65"), _
-ComClass(evrovanDruckengine.ClassId, evrovanDruckengine.InterfaceId, evrovanDruckengine.EventsId), _
-ClassInterface(ClassInterfaceType.None)> _
+<ComClass(evrovanDruckengine.ClassId, evrovanDruckengine.InterfaceId, evrovanDruckengine.EventsId)> _
 Public Class evrovanDruckengine
 
 #Region " COM GUIDs "

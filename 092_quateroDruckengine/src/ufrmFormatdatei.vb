@@ -5,7 +5,7 @@ Public Class ufrmFormatdatei
     Implements IFormGestaltungLoadSave
     Private intVorlageNr As Integer
     Private intFormNummer As Integer
-    Public Property Dirty As Boolean
+    Public Property Dirty As Boolean Implements IFormGestaltungLoadSave.Dirty
     Private Sub CheckDeckblattLLVisible()
         If NameDeckblattDatei.Text <> "" Then
             ' Option Compare Text makes this comparison case-insensitive, so ".lst" also shows the
@@ -47,7 +47,7 @@ Public Class ufrmFormatdatei
         cmdLLEditDeckblatt.Height = NameDeckblattDatei.cmdSelectFile.Height
         cmdLLEditDeckblatt.Top = NameDeckblattDatei.Top
     End Sub
-    Public Sub LoadDruckForm(ByVal RechnerName As String, ByVal FormNummer As Integer, ByVal VorlageNr As Integer)
+    Public Sub LoadDruckForm(ByVal RechnerName As String, ByVal FormNummer As Integer, ByVal VorlageNr As Integer) Implements IFormGestaltungLoadSave.LoadDruckForm
         Dim ds As New DataSet()
 
         Dim sql As SqlClient.SqlConnection
@@ -102,7 +102,7 @@ Public Class ufrmFormatdatei
 
         CheckDeckblattLLVisible()
     End Sub
-    Public Sub SaveDruckForm()
+    Public Sub SaveDruckForm() Implements IFormGestaltungLoadSave.SaveDruckForm
         Dim ArtNum As Integer
         If blnEtikett.Checked Then
             ArtNum = 1
@@ -120,7 +120,7 @@ Public Class ufrmFormatdatei
                 "FormStatus=" & intFormNummer)
     End Sub
 
-    Public Sub RemoveEventHandler()
+    Public Sub RemoveEventHandler() Implements IFormGestaltungLoadSave.RemoveEventHandler
         RemoveHandler NameFormatdatei.FileName.TextChanged, AddressOf SetDirty
         RemoveHandler NameDeckblattDatei.FileName.TextChanged, AddressOf DeckblattSetDirty
         RemoveHandler AnzahlExemplare.ValueChanged, AddressOf SetDirty

@@ -13,7 +13,7 @@ Public Class ufrmMahnungVorSchlusstexte
     ''' </summary>
     Dim intVorlageNr As Integer
 
-    Public Function CanSave() As Boolean
+    Public Function CanSave() As Boolean Implements IFormGestaltungLoadSave.CanSave
         Return True
     End Function
 
@@ -76,7 +76,7 @@ Public Class ufrmMahnungVorSchlusstexte
         Dirty = True
     End Sub
 
-    Public Sub RemoveEventHandler()
+    Public Sub RemoveEventHandler() Implements IFormGestaltungLoadSave.RemoveEventHandler
         RemoveHandler Vortext.TextChanged, AddressOf SetDirty
         RemoveHandler Schlußtext.TextChanged, AddressOf SetDirty
         RemoveHandler Überschrift.TextChanged, AddressOf SetDirty
@@ -96,7 +96,7 @@ Public Class ufrmMahnungVorSchlusstexte
         LSchlußtext.Height = CInt(h / 2 - p)
     End Sub
 
-    Property IntellisenseBox() As IntellisenseListBox
+    Property IntellisenseBox() As IntellisenseListBox Implements IFormGestaltungLoadSave.IntellisenseBox
         Set(ByVal value As IntellisenseListBox)
             Vortext.IntellisenseBox = value
             Schlußtext.IntellisenseBox = value
@@ -116,6 +116,6 @@ Public Class ufrmMahnungVorSchlusstexte
         Schlußtext.IntellisenseBox.evrovanParentRTFControl = Schlußtext
     End Sub
 
-    Public Property SchachtEinstellungen() As clsBaseDruckerSchacht
+    Public Property SchachtEinstellungen() As clsBaseDruckerSchacht Implements IFormGestaltungLoadSave.SchachtEinstellungen
 
 End Class

@@ -20,7 +20,7 @@ Public Class ufrmMailPDFArchivierung
         Dirty = True
     End Sub
 
-    Public Property DatenProvider() As clsBaseLLDatenProvider
+    Public Property DatenProvider() As clsBaseLLDatenProvider Implements IFormGestaltungLoadSave.DatenProvider
         Get
             DatenProvider = objDatenProvider
         End Get

@@ -148,7 +148,7 @@ Public Class ufrmProjektRegieTexte
 		End Set
 	End Property
 
-	Public Sub RemoveEventHandler()
+	Public Sub RemoveEventHandler() Implements IFormGestaltungLoadSave.RemoveEventHandler
 		RemoveHandler AbsenderSichtfenster.TextChanged, AddressOf SetDirty
 		RemoveHandler ÜberschriftText.TextChanged, AddressOf SetDirty
 		RemoveHandler GewerkText.TextChanged, AddressOf SetDirty
@@ -170,7 +170,7 @@ Public Class ufrmProjektRegieTexte
 	''' The names here must match the cases in ReadFromCollection. The two check boxes contribute
 	''' their caption text, not their checked state.
 	''' </summary>
-	Function TexteToCollection() As Collection Implements IFormGestaltungLoadSave.TexteToCollection
+	Function TexteToCollection() As Collection
 		Dim Collection As New Collection
 		Collection.Add(New String() {"AbsenderSichtfenster", Me.AbsenderSichtfenster.Text})
 		Collection.Add(New String() {"ÜberschriftText", Me.ÜberschriftText.Text})
@@ -192,7 +192,7 @@ Public Class ufrmProjektRegieTexte
 	End Function
 
 
-	Sub ReadFromCollection(ByVal C As Collection) Implements IFormGestaltungLoadSave.ReadFromCollection
+	Sub ReadFromCollection(ByVal C As Collection)
 		Dim strFieldName As String
 		Dim strValue As String
 		' Each item must be an indexable pair of name and value, as built by TexteToCollection.

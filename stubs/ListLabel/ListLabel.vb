@@ -153,6 +153,39 @@ Namespace Global.combit.ListLabel25
         End Function
     End Class
 
+    Public Class VariableCollection
+        Inherits ElementCollection
+    End Class
+
+    Public Class FieldCollection
+        Inherits ElementCollection
+    End Class
+
+    Public Enum LlDialogMode
+        None = 0
+    End Enum
+
+    ''' <summary>Numbers as the callers pass them (22 to 25: the form element values of a project).</summary>
+    Public Enum LlProjectParameter
+        None = 0
+    End Enum
+
+    Public Class ProjectParameter
+        Public Property Value As String
+    End Class
+
+    ''' <summary>Project parameters by number; a parameter asked for is made and kept.</summary>
+    Public Class ProjectParameterCollection
+        Private ReadOnly m_Items As New Dictionary(Of LlProjectParameter, ProjectParameter)
+
+        Default Public ReadOnly Property Item(ByVal Parameter As LlProjectParameter) As ProjectParameter
+            Get
+                If Not m_Items.ContainsKey(Parameter) Then m_Items(Parameter) = New ProjectParameter
+                Return m_Items(Parameter)
+            End Get
+        End Property
+    End Class
+
     Public Class ExportOptionCollection
         Private ReadOnly m_Options As New Dictionary(Of LlExportOption, String)
 
@@ -198,6 +231,7 @@ Namespace Global.combit.ListLabel25
 
     ''' <summary>A function offered in the designer; no layout evaluates it here.</summary>
     Public Class DesignerFunction
+        Implements IDisposable
         Public Property FunctionName As String
         Public Property GroupName As String
         Public Property Description As String
@@ -209,6 +243,9 @@ Namespace Global.combit.ListLabel25
         Public Property Parameter3 As DesignerFunctionParameter
         Public Property Parameter4 As DesignerFunctionParameter
         Public Event EvaluateFunction(ByVal sender As Object, ByVal e As EvaluateFunctionEventArgs)
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
     End Class
 
     Public Class AutoDefineNewPageEventArgs
@@ -267,9 +304,17 @@ Namespace Global.combit.ListLabel25
         Public Property Language As LlLanguage
         Public Property IncrementalPreview As Boolean
         Public Property AutoBoxType As LlBoxType
+        Public Property AutoDesignerPreview As Boolean
+        Public Property ConvertCRLF As Boolean
+        Public Property DelayTableHeader As Boolean
+        Public Property DialogMode As LlDialogMode
+        Public Property IncludeFontDescent As Boolean
+        Public Property NoParameterCheck As Boolean
+        Public Property VarsCaseSensitive As Boolean
+        Public ReadOnly Property ProjectParameters As New ProjectParameterCollection
         Public ReadOnly Property Core As New LlCore With {.Owner = Me}
-        Public ReadOnly Property Variables As New ElementCollection
-        Public ReadOnly Property Fields As New ElementCollection
+        Public ReadOnly Property Variables As New VariableCollection
+        Public ReadOnly Property Fields As New FieldCollection
         Public ReadOnly Property ExportOptions As New ExportOptionCollection
         Public ReadOnly Property DesignerFunctions As New List(Of DesignerFunction)
 

@@ -4,6 +4,8 @@
 ' LlPrintFields to the same plain text file as ListLabel.Print. Nothing overflows a page, no
 ' layout is read (every identifier counts as used), dialogs show nothing and return as if OK was
 ' pressed. The preview control is an empty control that keeps the file name and page it is given.
+' A preview file (PreviewFile, LlStgsys*) is the plain text file a job wrote: one page, and
+' ConvertTo copies it to the target file whatever the format asked for.
 Imports System.Text
 
 Namespace Global.combit.ListLabel25
@@ -13,7 +15,60 @@ Namespace Global.combit.ListLabel25
         Public Property Percentage As Integer
     End Class
 
+    Public Enum LlStgsysOption
+        None = 0
+    End Enum
+
+    Public Class PreviewFile
+        Implements IDisposable
+        Public ReadOnly Property FileName As String
+
+        Public Sub New(ByVal FileName As String)
+            Me.FileName = FileName
+        End Sub
+
+        Public Sub ConvertTo(ByVal TargetFile As String, ByVal Format As String)
+            IO.File.Copy(FileName, TargetFile, True)
+        End Sub
+
+        Public Sub Close()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
+    End Class
+
     Partial Public Class LlCore
+        Private Shared ReadOnly s_Storages As New Dictionary(Of IntPtr, String)
+        Private Shared s_LastStorage As Integer
+
+        ''' <summary>Opens a preview file; IntPtr.Zero when there is none.</summary>
+        Public Shared Function LlStgsysStorageOpen(ByVal FileName As String, ByVal TempPath As String, ByVal [ReadOnly] As Boolean, ByVal OneJobTranslation As Boolean) As IntPtr
+            If Not IO.File.Exists(FileName) Then Return IntPtr.Zero
+            SyncLock s_Storages
+                s_LastStorage += 1
+                s_Storages(New IntPtr(s_LastStorage)) = FileName
+                Return New IntPtr(s_LastStorage)
+            End SyncLock
+        End Function
+
+        Public Shared Function LlStgsysGetPageCount(ByVal Storage As IntPtr) As Integer
+            SyncLock s_Storages
+                Return If(s_Storages.ContainsKey(Storage), 1, 0)
+            End SyncLock
+        End Function
+
+        ''' <summary>No page carries options here.</summary>
+        Public Shared Function LlStgsysGetPageOptionValue(ByVal Storage As IntPtr, ByVal Page As Integer, ByVal [Option] As LlStgsysOption) As Integer
+            Return 0
+        End Function
+
+        Public Shared Sub LlStgsysStorageClose(ByVal Storage As IntPtr)
+            SyncLock s_Storages
+                s_Storages.Remove(Storage)
+            End SyncLock
+        End Sub
+
         Friend TempPath As String = IO.Path.GetTempPath()
         Friend Owner As ListLabel
         Private ReadOnly m_Options As New Dictionary(Of String, String)
