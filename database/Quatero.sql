@@ -1891,3 +1891,59 @@ CREATE TABLE System_ProgLog (
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Modul] nvarchar(25) NULL, [Beschreibung] nvarchar(1000) NULL,
     [Wichtigkeit] int NULL, [Datum] datetime NULL, [Benutzer] int NULL)
 GO
+-- Cost centres (Kostenstellen) and trades with their contra account (Auftrag_Gewerk), as the Regie
+-- dialogs (031) and the order parts list them; created here unless another part's lines did so.
+IF OBJECT_ID('Kostenstellen') IS NULL
+CREATE TABLE Kostenstellen (
+    [KostenStelle] nvarchar(10) NOT NULL PRIMARY KEY,
+    [Bezeichnung] nvarchar(100) NULL,
+    [Kostenart] int NULL)
+GO
+IF OBJECT_ID('Auftrag_Gewerk') IS NULL
+CREATE TABLE Auftrag_Gewerk (
+    [Gewerk] nvarchar(20) NOT NULL PRIMARY KEY,
+    [Gegenkonto] nvarchar(20) NULL)
+GO
+
+-- Article work table (ArtikelUGS, 087_QuateroArtikelDaten): per program (ProgID) the articles the
+-- search, the Doozer import and the UGS/basket readers hand on to the order parts.
+IF OBJECT_ID('ArtikelUGS') IS NULL
+CREATE TABLE ArtikelUGS (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProgID] varchar(50) NULL, [Uebernehmen] bit NULL,
+    [Nummer] int NULL, [HKZ] varchar(255) NULL, [BestellNr] varchar(255) NULL, [ArtikelNummer] varchar(255) NULL,
+    [AlternativeArtikelNr] varchar(255) NULL, [EuroArtikelNr] varchar(255) NULL, [HerstellerNr] varchar(255) NULL,
+    [RevNummer] varchar(255) NULL, [Matchcode] varchar(255) NULL, [Text1] varchar(255) NULL, [Text2] varchar(255) NULL,
+    [Text3] varchar(255) NULL, [Text4] varchar(255) NULL, [Langtext] nvarchar(max) NULL, [LangTextImmerDrucken] bit NULL,
+    [Menge] float NULL, [MengenEinheit] varchar(255) NULL, [PreisPer] varchar(255) NULL, [PreisArt] varchar(255) NULL,
+    [EK] float NULL, [Brutto] float NULL, [Netto] float NULL, [ListenVk] float NULL, [Werkspreis] float NULL,
+    [Rabatt] float NULL, [VKMulti] float NULL, [VKMultiKleinteile] float NULL, [ZuschlagVk] float NULL,
+    [ZuschlagVKKleinteile] float NULL, [ZuschlagGruppe] varchar(255) NULL, [Rab_ZuschlagGruppeAuftrag] varchar(255) NULL,
+    [Rab_ZuschlagGruppeKleinteile] varchar(255) NULL, [Manueller_VK] bit NULL, [Mwst] varchar(255) NULL,
+    [LohnMinuten] float NULL, [LohnMinutenEigen] float NULL, [Lohnanteil] float NULL, [Para35Anteil] float NULL,
+    [Warengruppe] varchar(255) NULL, [Kennung] int NULL, [KZ] int NULL, [Kennziffer] varchar(10) NULL,
+    [Vkz] int NULL, [VKZ_String] varchar(255) NULL, [PositionsNummer] varchar(255) NULL, [LaumPosNummer] varchar(255) NULL,
+    [LaumPosNrHW] varchar(255) NULL, [Sortierung] int NULL, [Zeile] int NULL, [Ebene] int NULL, [ArtikelStufe] int NULL,
+    [VonPos] int NULL, [BisPos] int NULL, [HauptArtikel] bit NULL, [MakroNummer] varchar(255) NULL,
+    [MakroText] varchar(255) NULL, [MakroSetMerker] varchar(255) NULL, [VomWarenkorb] bit NULL, [Lager] int NULL,
+    [Lagerfach] varchar(255) NULL, [LagerBestand] float NULL, [Menge_Bestellt] float NULL, [Menge_Disponibel] float NULL,
+    [Menge_Verplant] float NULL, [Statistik_StueckVK] float NULL, [Gelöscht] bit NULL, [Löschdatum] datetime NULL,
+    [AnlageDatum] datetime NULL, [AenderungsDatum] datetime NULL, [PreisAenderungsDatum] datetime NULL,
+    [BewegungsDatum] datetime NULL, [LetztEKDatum] datetime NULL)
+GO
+-- Header of an imported Doozer order (Doozer_Positionen_Import), one row per ProgID; the order
+-- parts (022, 054) read it after the import.
+IF OBJECT_ID('Doozer_AuftragKopf') IS NULL
+CREATE TABLE Doozer_AuftragKopf (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProgID] varchar(50) NULL, [Auftragsnummer] nvarchar(10) NULL,
+    [Adresse] nvarchar(100) NULL, [Adresse_Strasse] nvarchar(100) NULL, [Adresse_PLZ] nvarchar(6) NULL,
+    [Adresse_Ort] nvarchar(100) NULL, [Lage] nvarchar(100) NULL, [Gesamtfläche] nvarchar(20) NULL,
+    [Vormieter] nvarchar(100) NULL, [Hauswart] nvarchar(100) NULL, [NeuvermietungsDatum] datetime NULL,
+    [LeerstandsDatum] datetime NULL, [Start_Ausführung] datetime NULL, [Ende_Ausführung] datetime NULL,
+    [WohnungsID] nvarchar(100) NULL, [Masnahmenart] nvarchar(100) NULL, [Sonstiges] nvarchar(max) NULL)
+GO
+-- Order statuses (StatusNr, text): the status list of the order parts (055, 002); the position
+-- info options of 085 show one display mode per status up to 80.
+IF OBJECT_ID('Auftrag_Status') IS NULL
+CREATE TABLE Auftrag_Status (
+    [StatusNr] int NOT NULL PRIMARY KEY, [StatusText] nvarchar(50) NULL)
+GO

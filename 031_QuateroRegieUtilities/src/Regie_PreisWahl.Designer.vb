@@ -203,7 +203,7 @@ Partial Class Regie_PreisWahl
         Me.btnOk.Location = New System.Drawing.Point(372, 243)
         Me.btnOk.Name = "btnOk"
         Me.btnOk.Size = New System.Drawing.Size(105, 32)
-        Me.btnOk.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnOk.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOk.EvrovanClickOnEnter = False
         Me.btnOk.EvrovanImageKey = "OK"
         Me.btnOk.TabIndex = 21

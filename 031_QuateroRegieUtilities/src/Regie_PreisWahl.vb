@@ -25,7 +25,7 @@ Public Class Regie_PreisWahl
         RechnungZusammenfassen = grpRechnungZusammenfassen.GetSelectedValue
 
         Monteur = CInt(cbxMonteur.SelectedValue)
-        If Not NumLeer(Monteur) AndAlso Monteur > 0 Then
+        If Not UtilInt.NumLeer(Monteur) AndAlso Monteur > 0 Then
             MonteurName1 = DLookUp("Name1", "Adressen", "Nummer=" & Monteur.ToString & " AND Gruppe=4")
             MonteurSuchname = DLookUp("Suchname", "Adressen", "Nummer=" & Monteur.ToString & " AND Gruppe=4")
         Else
@@ -39,6 +39,14 @@ Public Class Regie_PreisWahl
         Kostenstelle = NZ(cbxKostenstelle.SelectedValue)
 
         DialogResult = System.Windows.Forms.DialogResult.OK
+    End Sub
+
+    ''' <summary>
+    ''' The caller sets MonteurSuchname after the constructor, so its fitter is selected here.
+    ''' </summary>
+    Private Sub Regie_PreisWahl_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ' Single quotes are doubled so the search name stays one SQL string literal.
+        If Not IsStringLeer(MonteurSuchname) Then cbxMonteur.SelectedValue = DLookUp("Nummer", "Adressen", "Suchname='" & MonteurSuchname.Replace("'", "''") & "' AND Gruppe=4")
     End Sub
 
     Private Sub btnOk_Click(sender As Object, e As EventArgs) Handles btnOk.Click
@@ -58,8 +66,6 @@ Public Class Regie_PreisWahl
 
         clsControls.CmbxKostenstelleBesetzen(cbxKostenstelle)
 
-        ' Single quotes are doubled so the search name stays one SQL string literal.
-        If Not IsStringLeer(MonteurSuchname) Then cbxMonteur.SelectedValue = DLookUp("Nummer", "Adressen", "Suchname='" & MonteurSuchname.Replace("'", "''") & "' AND Gruppe=4")
         ' Cancel is the default, so closing the form any way other than OK reports Cancel.
         ' Speichern switches it to OK.
         DialogResult = System.Windows.Forms.DialogResult.Cancel

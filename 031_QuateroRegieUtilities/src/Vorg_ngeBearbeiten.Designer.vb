@@ -665,7 +665,7 @@ Partial Class VorgängeBearbeiten
         Me.grdVorschau.EvrovanDGVColsNotInvisible = Nothing
         Me.grdVorschau.EvrovanDGVEditColumns = Nothing
         Me.grdVorschau.EvrovanDGVRegistryKey = ""
-        Me.grdVorschau.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.DefaultEinstellungenAusWerteliste
+        Me.grdVorschau.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdVorschau.TabIndex = 0
         '
         'lblFilter

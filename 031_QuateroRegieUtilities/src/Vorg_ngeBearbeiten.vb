@@ -157,14 +157,14 @@ Public Class VorgängeBearbeiten
         End If
         Upd = Upd & " WHERE " & FilterBastlen()
         If EvrovanMsgBox.Show("Achtung - Sie beabsichtigen die Felder, die Sie unter 'setzen in DB' angehakt haben, in der Regietabelle zu verändern" _
-            , CType(SEKOption.CancelButton Or SEKOption.OKButton Or SEKOption.Information, EvrovanMsgBoxStyle), "Felder updaten", "Abbrechen", "Datenbank im Stapel ändern") = EvrovanMsgBoxResult.OK Then
+            , EvrovanMsgBoxStyle.ButtonYesNoCustum + EvrovanMsgBoxStyle.PictureInformation, "Felder updaten", "Abbrechen", "Datenbank im Stapel ändern") = EvrovanMsgBoxResult.EvrovanYes Then
 
             ' The count is built from the same filter as the WHERE of Upd. The dialogs are modal,
             ' so the controls cannot change in between.
             Dim AnzahlDS As Integer = Daten.SqlConnector.DCount("Nummer", "KleinteilKopf", FilterBastlen())
 
             If EvrovanMsgBox.Show("Es werden " & AnzahlDS.ToString & " Datensätze verändert!!!" _
-                , CType(SEKOption.CancelButton Or SEKOption.OKButton Or SEKOption.Information, EvrovanMsgBoxStyle), "JA - Felder updaten", "Abbrechen", "Datenbank im Stapel ändern") = EvrovanMsgBoxResult.OK Then
+                , EvrovanMsgBoxStyle.ButtonYesNoCustum + EvrovanMsgBoxStyle.PictureInformation, "JA - Felder updaten", "Abbrechen", "Datenbank im Stapel ändern") = EvrovanMsgBoxResult.EvrovanYes Then
                 Dim SqlCmd As New SqlClient.SqlCommand
                 SqlCmd.Connection = Daten.SqlConnector.GetSqlCon
                 ' Bulk updates over many rows can exceed the default 30-second command timeout, so
@@ -175,20 +175,20 @@ Public Class VorgängeBearbeiten
                 SqlCmd.ExecuteNonQuery()
                 MsgBox("Änderungen durchgeführt")
                 ' The log records the filter text, not the field values set.
-                ProgLog.Anlegen(ProgLog.EvrovanModul.Regie, "Änderungen: " & UtilString.NZ(FilterBastlen()), ProgLog.Wichtigkeit.Warnung)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.Kleinteile, "Änderungen: " & UtilString.NZ(FilterBastlen()), ProgLog.Wichtigkeit.kritisch)
             End If
         End If
     End Sub
 
     Private Sub btnLöschen_Click(sender As Object, e As EventArgs) Handles btnLöschen.Click
         If EvrovanMsgBox.Show("Achtung - Sie beabsichtigen Regieaufträge zu löschen. Dieser Vorgang kann nicht rückgängig gemacht werden" _
-            , CType(SEKOption.CancelButton Or SEKOption.OKButton Or SEKOption.Information, EvrovanMsgBoxStyle), "Vorgänge unwiederruflich löschen", "Abbrechen", "Stapellöschen") = EvrovanMsgBoxResult.OK Then
+            , EvrovanMsgBoxStyle.ButtonYesNoCustum + EvrovanMsgBoxStyle.PictureInformation, "Vorgänge unwiederruflich löschen", "Abbrechen", "Stapellöschen") = EvrovanMsgBoxResult.EvrovanYes Then
 
 
             Dim AnzahlDS As Integer = Daten.SqlConnector.DCount("Nummer", "KleinteilKopf", FilterBastlen())
 
             If EvrovanMsgBox.Show("Es werden " & AnzahlDS.ToString & " unwiederruflich gelöscht !!!" _
-                , CType(SEKOption.CancelButton Or SEKOption.OKButton Or SEKOption.Information, EvrovanMsgBoxStyle), "JA - Vorgänge löschen", "Abbrechen", "Datenbank im Stapel ändern") = EvrovanMsgBoxResult.OK Then
+                , EvrovanMsgBoxStyle.ButtonYesNoCustum + EvrovanMsgBoxStyle.PictureInformation, "JA - Vorgänge löschen", "Abbrechen", "Datenbank im Stapel ändern") = EvrovanMsgBoxResult.EvrovanYes Then
 
                 Dim LöschListe As DataTable
 
@@ -203,7 +203,7 @@ Public Class VorgängeBearbeiten
                     ' single DELETE on KleinteilKopf.
                     cD.AuftragLöschen()
                 Next
-                ProgLog.Anlegen(ProgLog.EvrovanModul.Regie, "Löschen: " & UtilString.NZ(FilterBastlen()), ProgLog.Wichtigkeit.Warnung)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.Kleinteile, "Löschen: " & UtilString.NZ(FilterBastlen()), ProgLog.Wichtigkeit.kritisch)
                 MsgBox("Löschung wurde durchgeführt")
                 ' The number lists are reloaded so deleted numbers are no longer offered.
                 drpVorgängeSetzen(cbxVonVorgang)

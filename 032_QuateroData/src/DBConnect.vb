@@ -45,7 +45,7 @@ Public Class DBConnect
             bdp.BankdateiEinspielen(True)
             Basis.frmBanken.AutoReorg = True
             Basis.Vorgaben.VorgabeApp.IgnoreZugriffRecht = True
-            Basis.Vorgaben.VorgabeApp.OpenVorgabewerte(Basis.Vorgaben.VorgabeParentNode.Adressen, "Banken", False, Nothing, Basis.Vorgaben.VorgabeBaumConfigFile.Kundendaten)
+            Basis.Vorgaben.VorgabeApp.OpenVorgabewerte(Basis.Vorgaben.VorgabeParentNode.Adressen, "Banken", False, Nothing, Basis.Vorgaben.VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
             Basis.Vorgaben.VorgabeApp.IgnoreZugriffRecht = False
             Application.DoEvents()
         End If

@@ -43,7 +43,7 @@ Public Class DatenbankStandort
             ' empty.
             DBConnect.SqlConnector.RunSql("TRUNCATE TABLE System_SQLScriptVersionen")
             DBConnect.UpdateDatenbank()
-            EvrovanMsgBox.Show("Datenbank erfolgreich aktualisiert.", EvrovanMsgBoxStyle.Information, "Information")
+            EvrovanMsgBox.Show("Datenbank erfolgreich aktualisiert.", EvrovanMsgBoxStyle.PictureInformation, "Information")
         Catch ex As Exception
             Throw (ex)
         Finally
@@ -57,7 +57,7 @@ Public Class DatenbankStandort
         txtDatenbankVersion.Text = Quatero.Basis.Vorgaben.VorgabeStr.GetVorgabewert("Version")
         txtProgrammVersion.Text = CStr(Globals.ProgrammVersion)
         txtDatenpfad.Text = ProgPfad.DatenPfad
-        txtDatenbankVerbindung.Text = Basis.Registry.RegistryStr.GetSetting(Basis.Registry.RegistrySection.ODBC, "ODBC_Connect")
+        txtDatenbankVerbindung.Text = Basis.Registry.RegistryStr.GetSetting(Basis.Registry.RegistrySection.Pfade, "ODBC_Connect")
         Dim MySqlConnection As SqlConnection = DBConnect.SqlConnector.GetSqlCon()
         ' GetSqlCon can return Nothing; the hidden ADO box then keeps its designer default.
         If MySqlConnection IsNot Nothing Then

@@ -120,7 +120,7 @@ Public Class SQLCodeProvider
 
         ' Any answer but Yes leaves IsCheckOK False, and Execute then returns without running the
         ' statement.
-        If EvrovanMsgBox.Show(info + vbCrLf + "Möchen Sie sicher den " + checkwhat + " Befehl ausführen?", EvrovanMsgBoxStyle.YesNo + EvrovanMsgBoxStyle.Critical, "Ausführen", "Nicht ausführen", "Vorsicht") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show(info + vbCrLf + "Möchen Sie sicher den " + checkwhat + " Befehl ausführen?", EvrovanMsgBoxStyle.ButtonYesNoCustum + EvrovanMsgBoxStyle.PictureCritical, "Ausführen", "Nicht ausführen", "Vorsicht") = EvrovanMsgBoxResult.EvrovanYes Then
             result.IsCheckOK = True
             Return result
         End If

@@ -85,7 +85,7 @@ Partial Class SQLQueryAusführen
         Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = "SQLQueryAusführen_Splitter"
-        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.Persistence
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.EvrovanSplitContainer1.EvrovanSplitterLineEnabled = True
         Me.EvrovanSplitContainer1.TabIndex = 0
         '
@@ -147,7 +147,7 @@ Partial Class SQLQueryAusführen
         Me.txtBezeichnung.EvrovanDataBoundProzentBox = False
         Me.txtBezeichnung.EvrovanFormatEnabled = False
         Me.txtBezeichnung.EvrovanFormatString = "#,##0.00"
-        Me.txtBezeichnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Normal
+        Me.txtBezeichnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBezeichnung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBezeichnung.EvrovanOnFocusTextSelected = False
         Me.txtBezeichnung.EvrovanProzentAusgabeAktivieren = False
@@ -176,7 +176,7 @@ Partial Class SQLQueryAusführen
         Me.txtErstelldatum.EvrovanDataBoundProzentBox = False
         Me.txtErstelldatum.EvrovanFormatEnabled = False
         Me.txtErstelldatum.EvrovanFormatString = "#,##0.00"
-        Me.txtErstelldatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Normal
+        Me.txtErstelldatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtErstelldatum.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtErstelldatum.EvrovanOnFocusTextSelected = False
         Me.txtErstelldatum.EvrovanProzentAusgabeAktivieren = False
@@ -205,7 +205,7 @@ Partial Class SQLQueryAusführen
         Me.txtErsteller.EvrovanDataBoundProzentBox = False
         Me.txtErsteller.EvrovanFormatEnabled = False
         Me.txtErsteller.EvrovanFormatString = "#,##0.00"
-        Me.txtErsteller.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Normal
+        Me.txtErsteller.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtErsteller.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtErsteller.EvrovanOnFocusTextSelected = False
         Me.txtErsteller.EvrovanProzentAusgabeAktivieren = False
@@ -247,7 +247,7 @@ Partial Class SQLQueryAusführen
         Me.btnAusführen.Location = New System.Drawing.Point(7, 87)
         Me.btnAusführen.Name = "btnAusführen"
         Me.btnAusführen.Size = New System.Drawing.Size(132, 32)
-        Me.btnAusführen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.NormSize
+        Me.btnAusführen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAusführen.EvrovanClickOnEnter = False
         Me.btnAusführen.EvrovanImageKey = "AusrufeZeichenRot"
         Me.btnAusführen.TabIndex = 15
@@ -359,7 +359,7 @@ Partial Class SQLQueryAusführen
         Me.grdErgebnis.EvrovanDGVColsNotInvisible = Nothing
         Me.grdErgebnis.EvrovanDGVEditColumns = Nothing
         Me.grdErgebnis.EvrovanDGVRegistryKey = ""
-        Me.grdErgebnis.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NoSave
+        Me.grdErgebnis.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdErgebnis.EvrovanDGVShowColumnsMenue = False
         Me.grdErgebnis.EvrovanDGVStyle = True
         Me.grdErgebnis.TabIndex = 16
@@ -385,7 +385,7 @@ Partial Class SQLQueryAusführen
         Me.txtMeldungen.EvrovanDataBoundProzentBox = False
         Me.txtMeldungen.EvrovanFormatEnabled = False
         Me.txtMeldungen.EvrovanFormatString = "#,##0.00"
-        Me.txtMeldungen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Normal
+        Me.txtMeldungen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMeldungen.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMeldungen.EvrovanOnFocusTextSelected = False
         Me.txtMeldungen.EvrovanProzentAusgabeAktivieren = False
@@ -417,7 +417,7 @@ Partial Class SQLQueryAusführen
         Me.txtSQL.EvrovanDataBoundProzentBox = False
         Me.txtSQL.EvrovanFormatEnabled = False
         Me.txtSQL.EvrovanFormatString = "#,##0.00"
-        Me.txtSQL.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Normal
+        Me.txtSQL.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSQL.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSQL.EvrovanOnFocusTextSelected = False
         Me.txtSQL.EvrovanProzentAusgabeAktivieren = False
@@ -435,7 +435,7 @@ Partial Class SQLQueryAusführen
         Me.Name = "SQLQueryAusführen"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.Standard
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.Text = "Abfragen ausführen"
         Me.EvrovanSplitContainer1.Panel1.ResumeLayout(False)
         Me.EvrovanSplitContainer1.Panel2.ResumeLayout(False)

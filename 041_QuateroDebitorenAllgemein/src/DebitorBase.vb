@@ -293,7 +293,7 @@ Public Class DebitorBase
         ' Header and invoice amount are read before any delete so the log entry still carries
         ' KdNr, date and amount. Deleting the bookings first would lose the amount.
         Nachlesen()
-        ProgLog.Anlegen(ProgLog.EvrovanModul.Debitoren, "Debitor " & m_RechNr & " gelöscht:  KdNr=" & UtilString.NZ(KdNr) & ", Rechdatum=" & UtilString.NZ(RechDatum) & ", Rechbetrag=" & UtilString.NZ(GetRechBetrag), ProgLog.Wichtigkeit.Hoch)
+        ProgLog.Anlegen(ProgLog.EvrovanModul.Debitorenverwaltung, "Debitor " & m_RechNr & " gelöscht:  KdNr=" & UtilString.NZ(KdNr) & ", Rechdatum=" & UtilString.NZ(RechDatum) & ", Rechbetrag=" & UtilString.NZ(GetRechBetrag), ProgLog.Wichtigkeit.kritisch)
         Dim preCmd As New SqlCommand
         preCmd.Connection = SqlConnector.GetSqlCon
         ' One parameter serves all five statements.

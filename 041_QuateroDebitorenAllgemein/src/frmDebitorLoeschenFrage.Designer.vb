@@ -40,7 +40,7 @@ Partial Class frmDebitorLoeschenFrage
         Me.cmdLöschen.Location = New System.Drawing.Point(57, 191)
         Me.cmdLöschen.Name = "cmdLöschen"
         Me.cmdLöschen.Size = New System.Drawing.Size(105, 32)
-        Me.cmdLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.löschen
+        Me.cmdLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmdLöschen.EvrovanClickOnEnter = False
         Me.cmdLöschen.EvrovanImageKey = ""
         Me.cmdLöschen.TabIndex = 11
@@ -55,7 +55,7 @@ Partial Class frmDebitorLoeschenFrage
         Me.cmdAbbruch.Location = New System.Drawing.Point(168, 191)
         Me.cmdAbbruch.Name = "cmdAbbruch"
         Me.cmdAbbruch.Size = New System.Drawing.Size(105, 32)
-        Me.cmdAbbruch.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.löschen
+        Me.cmdAbbruch.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmdAbbruch.EvrovanClickOnEnter = False
         Me.cmdAbbruch.EvrovanImageKey = Nothing
         Me.cmdAbbruch.TabIndex = 10
@@ -128,7 +128,7 @@ Partial Class frmDebitorLoeschenFrage
         Me.cmdCancel.Location = New System.Drawing.Point(279, 191)
         Me.cmdCancel.Name = "cmdCancel"
         Me.cmdCancel.Size = New System.Drawing.Size(105, 32)
-        Me.cmdCancel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.löschen
+        Me.cmdCancel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmdCancel.EvrovanClickOnEnter = False
         Me.cmdCancel.EvrovanImageKey = Nothing
         Me.cmdCancel.TabIndex = 13

@@ -273,7 +273,7 @@ Public Class frmDebitorLoeschenFrage
     End Sub
 
     Public Shared Sub KostenüberwachungLöschen(Quelle As Integer, AuftragNr As String, RechGutschriftNr As String)
-        ProgLog.Anlegen(ProgLog.EvrovanModul.Lit_Debitoren1, "KÜ Löschen gewählt VorgangNr='" & AuftragNr & "', RechNr='" & RechGutschriftNr & "'", ProgLog.Wichtigkeit.Normal)
+        ProgLog.Anlegen(ProgLog.EvrovanModul.Debitorenverwaltung, "KÜ Löschen gewählt VorgangNr='" & AuftragNr & "', RechNr='" & RechGutschriftNr & "'", ProgLog.Wichtigkeit.unkritisch)
         ' An empty invoice number removes the cost-monitoring bookings of the whole order.
         If RechGutschriftNr = "" Then
             KostenüberwachungAufrufStoredProcs.DeleteBuchungAusAuftrag(SqlConnect.GetSqlCon, IIf(Quelle = 1, "R", "P"), AuftragNr)
@@ -285,7 +285,7 @@ Public Class frmDebitorLoeschenFrage
 
     Public Shared Sub AdressenStatistikLöschen(Quelle As Integer, VorgangsTyp As Integer, AuftragNr As String, RechGutschriftNr As String)
         Dim sc As New SqlCommand
-        ProgLog.Anlegen(ProgLog.EvrovanModul.Lit_Debitoren1, "AdrStatistik Löschen gewählt VorgangNr='" & AuftragNr & "', RechNr='" & RechGutschriftNr & "'", ProgLog.Wichtigkeit.Normal)
+        ProgLog.Anlegen(ProgLog.EvrovanModul.Debitorenverwaltung, "AdrStatistik Löschen gewählt VorgangNr='" & AuftragNr & "', RechNr='" & RechGutschriftNr & "'", ProgLog.Wichtigkeit.unkritisch)
         sc.Connection = SqlConnect.GetSqlCon
         sc.CommandType = CommandType.Text
         ' Same wildcards as the count query: type 0 and an empty number match everything, and
@@ -314,14 +314,14 @@ Public Class frmDebitorLoeschenFrage
         If InKundenstatistikLoeschen.Enabled Then
             VorgabeBool.SaveVorgabewert(strSaveVorgabenKey & "_InKdStatistik", InKundenstatistikLoeschen.Checked)
         End If
-        Result = EvrovanMsgBoxResult.Ja
+        Result = EvrovanMsgBoxResult.EvrovanYes
 
         If blnDebitorAutomatischLöschen AndAlso InDebiLoeschen.Checked Then
             Dim info As String
             If strRechGutschriftNr = "" Then
-                ProgLog.Anlegen(ProgLog.EvrovanModul.Lit_Debitoren1, "alle Debitoren zu Vorgang ='" & strAuftragNr & "' löschen", ProgLog.Wichtigkeit.Normal)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.Debitorenverwaltung, "alle Debitoren zu Vorgang ='" & strAuftragNr & "' löschen", ProgLog.Wichtigkeit.unkritisch)
             Else
-                ProgLog.Anlegen(ProgLog.EvrovanModul.Lit_Debitoren1, "Debitor Löschen gewählt VorgangNr='" & strAuftragNr & "', RechNr='" & strRechGutschriftNr & "'", ProgLog.Wichtigkeit.Normal)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.Debitorenverwaltung, "Debitor Löschen gewählt VorgangNr='" & strAuftragNr & "', RechNr='" & strRechGutschriftNr & "'", ProgLog.Wichtigkeit.unkritisch)
             End If
 
             'Beim Löschen eines Debitors aufpassen, wenn Debitor bereits gebucht wurde:
@@ -331,27 +331,27 @@ Public Class frmDebitorLoeschenFrage
             If blnZahlungsBuchungenVorhanden OrElse intAnzRecFibuGebucht > 0 Then
                 If intAnzRecFibuGebucht = 0 Then
                     info = "Löschen nach Hinweis auf vorhandene Zahlungseingänge "
-                    If EvrovanMsgBox.Show("Achtung, es wurden bereits Zahlungseingänge gebucht! Debitor wirklich löschen?", EvrovanMsgBoxStyle.YesNo, "Debitor löschen", "nicht löschen") <> EvrovanMsgBoxResult.Ja Then
+                    If EvrovanMsgBox.Show("Achtung, es wurden bereits Zahlungseingänge gebucht! Debitor wirklich löschen?", EvrovanMsgBoxStyle.ButtonYesNo, "Debitor löschen", "nicht löschen") <> EvrovanMsgBoxResult.EvrovanYes Then
                         debiruf = False
-                        ProgLog.Anlegen(ProgLog.EvrovanModul.Lit_Debitoren1, info & "abgebrochen", ProgLog.Wichtigkeit.Normal)
+                        ProgLog.Anlegen(ProgLog.EvrovanModul.Debitorenverwaltung, info & "abgebrochen", ProgLog.Wichtigkeit.unkritisch)
                     Else
-                        ProgLog.Anlegen(ProgLog.EvrovanModul.Lit_Debitoren1, info & "bestätigt", ProgLog.Wichtigkeit.Normal)
+                        ProgLog.Anlegen(ProgLog.EvrovanModul.Debitorenverwaltung, info & "bestätigt", ProgLog.Wichtigkeit.unkritisch)
                     End If
                 ElseIf Not blnZahlungsBuchungenVorhanden Then
                     info = "Löschen nach Hinweis das bereits in Fibu gebucht "
-                    If EvrovanMsgBox.Show("Achtung, Debitor wurde bereits an die Fibu übertragen! Debitor wirklich löschen?", EvrovanMsgBoxStyle.YesNo, "Debitor löschen", "nicht löschen") <> EvrovanMsgBoxResult.Ja Then
+                    If EvrovanMsgBox.Show("Achtung, Debitor wurde bereits an die Fibu übertragen! Debitor wirklich löschen?", EvrovanMsgBoxStyle.ButtonYesNo, "Debitor löschen", "nicht löschen") <> EvrovanMsgBoxResult.EvrovanYes Then
                         debiruf = False
-                        ProgLog.Anlegen(ProgLog.EvrovanModul.Lit_Debitoren1, info & "abgebrochen", ProgLog.Wichtigkeit.Normal)
+                        ProgLog.Anlegen(ProgLog.EvrovanModul.Debitorenverwaltung, info & "abgebrochen", ProgLog.Wichtigkeit.unkritisch)
                     Else
-                        ProgLog.Anlegen(ProgLog.EvrovanModul.Lit_Debitoren1, info & "bestätigt", ProgLog.Wichtigkeit.Normal)
+                        ProgLog.Anlegen(ProgLog.EvrovanModul.Debitorenverwaltung, info & "bestätigt", ProgLog.Wichtigkeit.unkritisch)
                     End If
                 Else
                     info = "Löschen nach Hinweis auf Zahlungseingänge und Fibu gebucht "
-                    If EvrovanMsgBox.Show("Achtung, Debitor bereits in Fibu übertragen und Zahlungseingänge gebucht! Debitor wirklich löschen?", EvrovanMsgBoxStyle.YesNo, "Debitor löschen", "nicht löschen") <> EvrovanMsgBoxResult.Ja Then
+                    If EvrovanMsgBox.Show("Achtung, Debitor bereits in Fibu übertragen und Zahlungseingänge gebucht! Debitor wirklich löschen?", EvrovanMsgBoxStyle.ButtonYesNo, "Debitor löschen", "nicht löschen") <> EvrovanMsgBoxResult.EvrovanYes Then
                         debiruf = False
-                        ProgLog.Anlegen(ProgLog.EvrovanModul.Lit_Debitoren1, info & "abgebrochen", ProgLog.Wichtigkeit.Normal)
+                        ProgLog.Anlegen(ProgLog.EvrovanModul.Debitorenverwaltung, info & "abgebrochen", ProgLog.Wichtigkeit.unkritisch)
                     Else
-                        ProgLog.Anlegen(ProgLog.EvrovanModul.Lit_Debitoren1, info & "bestätigt", ProgLog.Wichtigkeit.Normal)
+                        ProgLog.Anlegen(ProgLog.EvrovanModul.Debitorenverwaltung, info & "bestätigt", ProgLog.Wichtigkeit.unkritisch)
                     End If
                 End If
             End If
@@ -385,11 +385,11 @@ Public Class frmDebitorLoeschenFrage
 
     Private Sub cmdAbbruch_Click(sender As Object, e As EventArgs) Handles cmdAbbruch.Click
         If cmdCancel.Visible Then
-            ProgLog.Anlegen(ProgLog.EvrovanModul.Lit_Debitoren1, "Adresswechsel: Löschen von Debi/Statistik/KÜ durch Benutzer abgebrochen (Vorgang='" & strAuftragNr & "')", ProgLog.Wichtigkeit.Normal)
-            Result = EvrovanMsgBoxResult.Ja
+            ProgLog.Anlegen(ProgLog.EvrovanModul.Debitorenverwaltung, "Adresswechsel: Löschen von Debi/Statistik/KÜ durch Benutzer abgebrochen (Vorgang='" & strAuftragNr & "')", ProgLog.Wichtigkeit.unkritisch)
+            Result = EvrovanMsgBoxResult.EvrovanYes
         Else
-            ProgLog.Anlegen(ProgLog.EvrovanModul.Lit_Debitoren1, "Komplettlöschung: Löschen von Debi/Statistik/KÜ durch Benutzer abgebrochen", ProgLog.Wichtigkeit.Normal)
-            Result = EvrovanMsgBoxResult.Nein
+            ProgLog.Anlegen(ProgLog.EvrovanModul.Debitorenverwaltung, "Komplettlöschung: Löschen von Debi/Statistik/KÜ durch Benutzer abgebrochen", ProgLog.Wichtigkeit.unkritisch)
+            Result = EvrovanMsgBoxResult.EvrovanNo
         End If
         Me.Close()
     End Sub
@@ -400,7 +400,7 @@ Public Class frmDebitorLoeschenFrage
     ''' </summary>
     Private Sub frmDebitorLoeschenFrage_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         If blnSchliessenWennKeineDetailbuchungen AndAlso Not blnDetailsVorhanden Then
-            Result = EvrovanMsgBoxResult.Ja
+            Result = EvrovanMsgBoxResult.EvrovanYes
             Me.Close()
         End If
     End Sub
@@ -408,7 +408,7 @@ Public Class frmDebitorLoeschenFrage
 #End Region
 
     Private Sub cmdCancel_Click(sender As Object, e As EventArgs) Handles cmdCancel.Click
-        Result = EvrovanMsgBoxResult.Abbrechen
+        Result = EvrovanMsgBoxResult.EvrovanCancel
         Me.Close()
     End Sub
 End Class

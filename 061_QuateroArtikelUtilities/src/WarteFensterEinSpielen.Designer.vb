@@ -52,7 +52,7 @@ Partial Class WarteFensterEinSpielen
         Me.tbxProtokoll.EvrovanDataBoundProzentBox = False
         Me.tbxProtokoll.EvrovanFormatEnabled = False
         Me.tbxProtokoll.EvrovanFormatString = "#,##0.00"
-        Me.tbxProtokoll.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Integer2Stellen
+        Me.tbxProtokoll.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxProtokoll.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxProtokoll.EvrovanOnFocusTextSelected = False
         Me.tbxProtokoll.EvrovanProzentAusgabeAktivieren = False

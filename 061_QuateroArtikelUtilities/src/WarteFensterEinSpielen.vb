@@ -52,7 +52,7 @@ Public Class WarteFensterEinSpielen
 
                 ' Colons are not allowed in Windows file names, so a time such as 14:05:07 becomes
                 ' 14_05_07.
-                ProtFolder += "Vorgang_" + NZ(FormatDateTime(Now, DateFormat.GeneralDate)).Replace(":", "_") + ".txt"
+                ProtFolder += "Vorgang_" + UtilString.NZ(FormatDateTime(Now, DateFormat.GeneralDate)).Replace(":", "_") + ".txt"
 
                 ' TextDatei erzeugen und öffnen:
                 Dim fileNr As Integer = FreeFile()

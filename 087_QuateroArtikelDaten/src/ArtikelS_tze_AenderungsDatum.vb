@@ -5,7 +5,7 @@ Imports Quatero.Basis.Datentypen
 Imports Quatero.Basis.Forms
 Imports Quatero.Artikel.Utilities.Artikel_GlobalVar
 Imports Quatero.Basis.IxmeTo
-Imports Datenhandling_Tools
+Imports Quatero.Artikel.Daten.Datenhandling_Tools
 Imports System.Data.SqlClient
 
 Partial Public Class Sätze
@@ -203,7 +203,7 @@ Partial Public Class Sätze
                             & "ProgID='" & Replace(ProgID, "'", "''") & "' AND LaumPosNrHW='" & Replace(LaumPosNrHW, "'", "''") _
                             & "' ORDER BY " & opt_Sortierung & " DESC")
                     Case Datenhandling_Tools.LeseArt.Wahlfrei
-                        If IsStringLeer(WhereStatement) Then
+                        If UtilString.IsStringLeer(WhereStatement) Then
                             dt = SqlConnector.GetData("SELECT TOP 1 * FROM ArtikelUGS WHERE " _
                                         & "ProgID='" & Replace(ProgID, "'", "''") & "' AND ID=" & ID.ToString)
                         Else

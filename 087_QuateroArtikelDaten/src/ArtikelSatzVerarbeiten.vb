@@ -1,8 +1,9 @@
 Option Explicit On
 Imports Quatero.Artikel.Utilities.Artikel_GlobalVar
-Imports Quatero.Artikel.Utilities.Sätze
+Imports Quatero.Artikel.Daten.Sätze
 Imports Quatero.Basis.Datenbank
 Imports Quatero.Basis.Datentypen
+Imports Quatero.Basis.Datentypen.UtilTypen
 Imports System.Data
 Imports Quatero.Artikel.Utilities
 
@@ -99,7 +100,7 @@ Public Class ArtikelSatzVerarbeiten
         SucheStarten_Bestellnr = False
         SuchOperator = OperatorSetzenAnhandSuchRichtung()
         FreieSuchAbfrage = "SELECT Nummer FROM Artikel WHERE BestellNr" + SuchOperator + "'" & SqlText(BestellNr) & "'"
-        If Not IsStringLeer(HKZ) Then
+        If Not UtilString.IsStringLeer(HKZ) Then
             FreieSuchAbfrage = FreieSuchAbfrage & " AND HKZ='" & SqlText(HKZ) & "'"
         End If
         NeueSuche.FreieSuchAbfrage = FreieSuchAbfrage
@@ -238,8 +239,8 @@ Public Class ArtikelSatzVerarbeiten
         sqlShort.Execute()
     End Sub
     Sub EigenenLangTextSchreiben(Satz As ArtikelSuchSatz)
-        If Not IsStringLeer(m_ArtikelSatz.Langtext) Then
-            If Not NumLeer(SqlConnector.DLookUp("Nummer", "ArtikelEigeneTexte", "Nummer=" & Satz.ArtikelID)) Then
+        If Not UtilString.IsStringLeer(m_ArtikelSatz.Langtext) Then
+            If Not UtilInt.NumLeer(SqlConnector.DLookUp("Nummer", "ArtikelEigeneTexte", "Nummer=" & Satz.ArtikelID)) Then
                 Dim sqlShort As New SqlShortUpdate("ArtikelEigeneTexte", "Nummer='" & Satz.ArtikelID & "'")
                 LangTextBesetzen(sqlShort, Satz)
             Else

@@ -644,7 +644,7 @@ End Function
 ''' </summary>
 Private Function SuchbegriffSonderZeichenErsetzen(ByVal SuchString As String) As String
 	SuchString = Replace(SuchString, "'", "['']")
-	If Not IsStringLeer(SuchString) Then
+	If Not UtilString.IsStringLeer(SuchString) Then
 		While (UtilInt.NZ(InStr(SuchString, "  "), 0)) > 0 And SuchString.Length > 2
 			SuchString = Replace(SuchString, "  ", " ")
 		End While
@@ -721,7 +721,7 @@ Private Sub SuchParameterbesetzen()
 			Suchen1 = SuchBegriff
 		Else
 
-			If Not IsStringLeer(SuchBegriff) Then
+			If Not UtilString.IsStringLeer(SuchBegriff) Then
 				' The quoted form needs more than two characters. A term that is just two
 				' quotes goes through word splitting instead.
 				If Left(SuchBegriff, 1) = Chr(34) And Right(SuchBegriff, 1) = Chr(34) And SuchBegriff.Length > 2 Then
@@ -748,7 +748,7 @@ Private Sub SuchParameterbesetzen()
 
 		' The empty dealer code becomes "ALL" before the macro check below, which receives
 		' m_HKZ.
-		If IsStringLeer(m_HKZ) Then
+		If UtilString.IsStringLeer(m_HKZ) Then
 			m_HKZ = "ALL"
 		End If
 
@@ -774,7 +774,7 @@ Private Sub SuchParameterbesetzen()
 
 
 		' A macro number takes priority over typed search words, so all keys are cleared.
-		If Not IsStringLeer(MakroNummer) Then
+		If Not UtilString.IsStringLeer(MakroNummer) Then
 			Suchen1 = ""
 			Suchen2 = ""
 			Suchen3 = ""
@@ -1115,8 +1115,8 @@ Private Sub Init()
 	' them, but m_MaxAnzahlArtikel keeps the value already read for this instance.
 	If m_MaxAnzahlArtikel > 300 Then
 
-       If Quatero.Basis.Forms.EvrovanMsgBox.Show("Einstellung für maximale Anzahl der gefundenen Artikel wurde auf " & Str(m_MaxAnzahlArtikel) & " eingestellt. Dies kann zu Wartezeiten bei der Suche führen", Quatero.Basis.Forms.EvrovanMsgBoxStyle.Critical + Quatero.Basis.Forms.EvrovanMsgBoxStyle.YesNo, "suchen", "Vorgabewerte ändern", "Artikel_Finder", "MaxAnzahlHoch", "Anzahl Suchartikel hoch") = Quatero.Basis.Forms.EvrovanMsgBoxResult.Yes Then
-           Quatero.Basis.Vorgaben.VorgabeApp.OpenVorgabewerte(Quatero.Basis.Vorgaben.VorgabeParentNode.SuchenFinden, "Finden", True, Nothing, Nothing)
+       If Quatero.Basis.Forms.EvrovanMsgBox.Show("Einstellung für maximale Anzahl der gefundenen Artikel wurde auf " & Str(m_MaxAnzahlArtikel) & " eingestellt. Dies kann zu Wartezeiten bei der Suche führen", Quatero.Basis.Forms.EvrovanMsgBoxStyle.PictureCritical + Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "suchen", "Vorgabewerte ändern", "Artikel_Finder", "MaxAnzahlHoch", "Anzahl Suchartikel hoch") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
+           Quatero.Basis.Vorgaben.VorgabeApp.OpenVorgabewerte(Quatero.Basis.Vorgaben.VorgabeParentNode.Artikel, "Finden", True, Nothing, Nothing)
            VorgabenVerwalten.globalVorgabenNachlesen()
        End If
    	End If

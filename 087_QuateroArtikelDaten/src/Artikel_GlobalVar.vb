@@ -657,7 +657,7 @@ Public Class Artikel_GlobalVar
     Public ReadOnly Property EKPreiseAnzeigen() As Boolean
         Get
             ' Evaluated against the access rights on every read; the result is not cached here.
-            Return Quatero.Basis.ZugriffRecht.Berechtigt(Quatero.Basis.ZugriffRecht.ZurgriffsRechtTyp.EinkaufsPreise_sehen)
+            Return Quatero.Basis.ZugriffRecht.Berechtigt(Quatero.Basis.ZugriffRecht.ZurgriffsRechtTyp.EKPreise_ansehen)
         End Get
     End Property
 

@@ -10,7 +10,7 @@ Imports System.Data.SqlClient
 Imports System.Web
 Imports Quatero.Controls
 
-Imports Datanorm
+Imports Quatero.Artikel.Daten.Datanorm
 Imports Quatero.Artikel.Utilities
 Imports Quatero.Artikel.Utilities.Artikel_GlobalVar
 Imports System.Text
@@ -391,7 +391,7 @@ Public Class Artikel_WebService
             If m_rc = 0 Then
 
             Else
-                EvrovanMsgBox.Show(m_FehlerTxt, , "Fehler bei der Verbindung")
+                EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.ButtonOKOnly, "Fehler bei der Verbindung")
                 FirmenDtb = Nothing
 
             End If
@@ -432,7 +432,7 @@ Public Class Artikel_WebService
                 If m_rc = 0 Then
                     Return True
                 Else
-                    EvrovanMsgBox.Show(m_FehlerTxt, , "Fehler bei der Verbindung")
+                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.ButtonOKOnly, "Fehler bei der Verbindung")
                     Return False
 
                 End If
@@ -477,7 +477,7 @@ Public Class Artikel_WebService
                 If m_rc = 0 Then
 
                 Else
-                    EvrovanMsgBox.Show(m_FehlerTxt, , "Fehler bei der Verbindung")
+                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.ButtonOKOnly, "Fehler bei der Verbindung")
                     DateienDtb = Nothing
 
                 End If
@@ -486,7 +486,7 @@ Public Class Artikel_WebService
                 Return DateienDtb
 
             Catch ex As Exception
-                EvrovanMsgBox.Show("Login fehlgeschlagen", , "Fehler bei der Verbindung")
+                EvrovanMsgBox.Show("Login fehlgeschlagen", EvrovanMsgBoxStyle.ButtonOKOnly, "Fehler bei der Verbindung")
                 Return Nothing
 
             End Try
@@ -525,7 +525,7 @@ Public Class Artikel_WebService
 
             If m_rc = 0 Then
             Else
-                EvrovanMsgBox.Show(m_FehlerTxt, , "Fehler bei der Verbindung")
+                EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.ButtonOKOnly, "Fehler bei der Verbindung")
                 DateiUpload = False
             End If
 
@@ -549,7 +549,7 @@ Public Class Artikel_WebService
                 m_FehlerTxt = UtilString.NZ(SQLCmd.Parameters("@FehlerTxt").Value)
 
                 If m_rc <> 0 Then
-                    EvrovanMsgBox.Show(m_FehlerTxt, , "Fehler bei der Verbindung")
+                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.ButtonOKOnly, "Fehler bei der Verbindung")
                 Else
                     Call m_del_VerarbeitungStart(Me, SourceDatei, TargetDatei)
                 End If
@@ -617,7 +617,7 @@ Public Class Artikel_WebService
             m_FehlerTxt = UtilString.NZ(SQLCmd.Parameters("@FehlerTxt").Value)
 
             If m_rc <> 0 Then
-                EvrovanMsgBox.Show(m_FehlerTxt, , "Fehler beim Schreiben vom SQL-Server auf Server-Lausfwerk")
+                EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.ButtonOKOnly, "Fehler beim Schreiben vom SQL-Server auf Server-Lausfwerk")
                 EvrovanService_Download_Test = False
             Else
 

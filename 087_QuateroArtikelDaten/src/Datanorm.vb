@@ -504,8 +504,8 @@ Public Class Datanorm
           EvrovanMsgBox.Show(
             "Achtung - In Ihrer Datenbank sind nur noch " & UtilString.NZ(intFrei.ToString) &
             " mb frei. Setzen Sie sich vor dem Einspielen bitte mit dem QUATERO Support in Verbindung.",
-            CType(EvrovanMsgBoxStyle.OK Or EvrovanMsgBoxStyle.Question, EvrovanMsgBoxStyle), "Mit Einspielen fortfahren",
-            "Abbrechen", "Platz wird knapp") = EvrovanMsgBoxResult.YES Then
+            CType(EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.PictureInformation, EvrovanMsgBoxStyle), "Mit Einspielen fortfahren",
+            "Abbrechen", "Platz wird knapp") = EvrovanMsgBoxResult.EvrovanYes Then
         GenugPlatzInDatenbank = True
       End If
     End If
@@ -519,7 +519,7 @@ Public Class Datanorm
   Public Shared Function DN5Check(ByVal strVorlaufSatz As String) As Boolean
 
     If UtilString.Left(strVorlaufSatz, 6) = "V;050;" Then
-      EvrovanMsgBox.Show("Datanorm Version 5.0 kann nicht übernommen werden, bitte Datanorm Version 4.0 verwenden", , "Datanormversion wird nicht unterstützt")
+      EvrovanMsgBox.Show("Datanorm Version 5.0 kann nicht übernommen werden, bitte Datanorm Version 4.0 verwenden", EvrovanMsgBoxStyle.ButtonOKOnly, "Datanormversion wird nicht unterstützt")
       Return False
     End If
     Return True
@@ -591,7 +591,7 @@ Public Class Datanorm
       Dim objFormDataDat As FormData
       Dim dtDueDatanorm As DataTable = Artikel_GlobalVar.SqlConnector.GetData("SELECT * FROM DATANORM_Fehler")
 
-      EvrovanMsgBox.Show("Prüfung der Datanormdateien startet jetzt - Bitte schließen Sie das gleich erscheinende Ergebnisfenster mit dem x.", CType(EvrovanMsgBoxStyle.OKCancel, EvrovanMsgBoxStyle), "OK", "Abbrechen", "Datatnorm", "prüfenFenster")
+      EvrovanMsgBox.Show("Prüfung der Datanormdateien startet jetzt - Bitte schließen Sie das gleich erscheinende Ergebnisfenster mit dem x.", CType(EvrovanMsgBoxStyle.ButtonYesNo, EvrovanMsgBoxStyle), "OK", "Abbrechen", "Datatnorm", "prüfenFenster")
       objFormDataDat = New FormData(dtDueDatanorm, True, "Ergebnis der Überprüfung")
 
     Catch ex As Exception
@@ -833,7 +833,7 @@ Public Class Datanorm
 
             '   Suchtabelle füllen
             Call DateienWarteEinspielenAnzSetzen(True, 0, 0, "Step 4 - Start: Suchwortdatei aufbauen - " & FormatDateTime(Now, DateFormat.GeneralDate))
-            Artikel_TextSucheAufbauen(False)
+            SharedFunktionen.Artikel_TextSucheAufbauen(False)
             Call DateienWarteEinspielenAnzSetzen(True, 0, 0, "Step 4 - Beendet: Suchwortdatei aufbauen - " & FormatDateTime(Now, DateFormat.GeneralDate))
           End If
         End While

@@ -73,7 +73,7 @@ Public Class DatanormVorgaben
         ' Single quotes are doubled for the SQL literal, so A'B becomes A''B.
         Dim DatanormPfad As String = UtilString.NZ(Artikel_GlobalVar.SqlConnector.DLookUp("DatanormPfad", "Händler", "Nummer='" & Replace(m_HKZ, "'", "''") & "'"), "")
         ' Without a stored folder, the registry value CDPfad is used, falling back to C:\QUATERO.
-        If IsStringLeer(DatanormPfad) Then
+        If UtilString.IsStringLeer(DatanormPfad) Then
             Dim cdreg As New RegistryStr(RegistrySection.ARTIKELAPP)
             DatanormPfad = cdreg.GetSetting("CDPfad", "C:\QUATERO")
         End If
@@ -133,7 +133,7 @@ Public Class DatanormVorgaben
 
     Public Property SourceVerzeichnis() As String
         Get
-            If Not IsStringLeer(m_SourceVerzeichnis) Then
+            If Not UtilString.IsStringLeer(m_SourceVerzeichnis) Then
                 ' Mid is 1-based, so "C:\Daten" yields ":". Paths without a drive letter, such as
                 ' UNC or relative paths, are returned without any check.
                 If Mid(m_SourceVerzeichnis, 2, 1) = ":" Then  ' Kontrolle Laufwerkskennung
@@ -141,8 +141,8 @@ Public Class DatanormVorgaben
                         ' The flag is only set when the user declines. After a Yes whose creation
                         ' failed, the question comes up again on the next read.
                         If Not PfadNichtgefundenFrageGestellt Then
-                            Dim res = EvrovanMsgBox.Show("Der Datanormpfad " & m_SourceVerzeichnis & " konnte nicht gefunden werden", EvrovanMsgBoxStyle.YesNo, "Pfad anlegen", "Nicht anlegen", "Verzeichnis erstellen")
-                            If res = EvrovanMsgBoxResult.Yes Then
+                            Dim res = EvrovanMsgBox.Show("Der Datanormpfad " & m_SourceVerzeichnis & " konnte nicht gefunden werden", EvrovanMsgBoxStyle.ButtonYesNo, "Pfad anlegen", "Nicht anlegen", "Verzeichnis erstellen")
+                            If res = EvrovanMsgBoxResult.EvrovanYes Then
                                 Try
                                     FileIO.FileSystem.CreateDirectory(m_SourceVerzeichnis)
                                 Catch ex As Exception

@@ -32,7 +32,7 @@ Public Class Datenhandling_Tools
         If FileExist(Dateiname) Then
             ' With the suppression flag set, an existing file is deleted without asking, because
             ' OrElse skips the dialog.
-            If ÜberschreibenFrageUnterdrücken OrElse EvrovanMsgBox.Show("Die Datei: " & Dateiname & " existiert bereits.", EvrovanMsgBoxStyle.Yes_von_Vb6_VbcOK_NO_No_Ja_Nein, "Überschreiben", "Abbrechen", "Datei vorhanden") = EvrovanMsgBoxResult.vbbYes Then
+            If ÜberschreibenFrageUnterdrücken OrElse EvrovanMsgBox.Show("Die Datei: " & Dateiname & " existiert bereits.", EvrovanMsgBoxStyle.ButtonYesNo, "Überschreiben", "Abbrechen", "Datei vorhanden") = EvrovanMsgBoxResult.EvrovanYes Then
                 Kill(Dateiname)
             Else
                 SchonDaUndWeiter = False

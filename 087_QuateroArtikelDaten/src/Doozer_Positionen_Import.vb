@@ -83,7 +83,7 @@ Public Class Doozer_Positionen_Import
           VorgabenVerwalten.globalVorgaben.DoozerPfad = UtilString.GetPathName(DateiName)
         End If
         If UtilString.IsStringLeer(DateiName) Then
-          EvrovanMsgBox.Show("Keine Datei zum Einspielen vorhanden", EvrovanMsgBoxStyle.OkOnly)
+          EvrovanMsgBox.Show("Keine Datei zum Einspielen vorhanden", EvrovanMsgBoxStyle.ButtonOKOnly)
           Return False
         End If
       End If
@@ -95,7 +95,7 @@ Public Class Doozer_Positionen_Import
         .HasFieldsEnclosedInQuotes = True
       }
       If m_fs.EndOfData Then
-        EvrovanMsgBox.Show("Keine Positionen vorhanden", EvrovanMsgBoxStyle.OkOnly)
+        EvrovanMsgBox.Show("Keine Positionen vorhanden", EvrovanMsgBoxStyle.ButtonOKOnly)
         Return False
       End If
 
@@ -111,7 +111,7 @@ Public Class Doozer_Positionen_Import
           VorgabenVerwalten.globalVorgaben.DoozerPfad = UtilString.GetPathName(DateiName)
         End If
         If UtilString.IsStringLeer(DateiName) Then
-          EvrovanMsgBox.Show("Keine Datei zum Einspielen vorhanden", EvrovanMsgBoxStyle.OkOnly)
+          EvrovanMsgBox.Show("Keine Datei zum Einspielen vorhanden", EvrovanMsgBoxStyle.ButtonOKOnly)
           Return False
         End If
       End If

@@ -95,7 +95,6 @@ Partial Public Class Sätze
 
 		Public Property KZ As Integer
 
-		Public Property ListenVk As Decimal
 
 	End Class
 #End Region

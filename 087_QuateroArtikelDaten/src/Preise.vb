@@ -1,8 +1,6 @@
 Imports System.Data.SqlClient
 Imports Quatero.Artikel.Utilities.Artikel_GlobalVar
 Imports Quatero.Basis.Datentypen.UtilDouble
-Imports Quatero.Basis.Datentypen.UtilString
-Imports Quatero.Basis.Datentypen.UtilInt
 
 
 ''' <summary>
@@ -298,13 +296,13 @@ Public Class Preise
             Dim sql As String
             If m_PreisFest = False Then
                 ' An Ekmulti that is NULL or 0 is stored as 1, and any other value is kept.
-                sql = "Update Artikel SET Ekmulti=case when isnull(Ekmulti,0) = 0 THEN 1 ELSE Ekmulti END, Brutto=" & ReplaceKomma(m_VKListe) & " WHERE Nummer=" & m_ArtikelNummer
+                sql = "Update Artikel SET Ekmulti=case when isnull(Ekmulti,0) = 0 THEN 1 ELSE Ekmulti END, Brutto=" & UtilString.ReplaceKomma(m_VKListe) & " WHERE Nummer=" & m_ArtikelNummer
                 If SqlConnector.RunSql(sql) = False Then
                     NeuenArtikelVkSpeichern = False
                     MsgBox("Preisupdate Brutto fehlgeschlagen")
                 End If
             Else
-                sql = "Update Artikel SET Vkliste=" & ReplaceKomma(m_VKListe) & " WHERE Nummer=" & m_ArtikelNummer
+                sql = "Update Artikel SET Vkliste=" & UtilString.ReplaceKomma(m_VKListe) & " WHERE Nummer=" & m_ArtikelNummer
                 If SqlConnector.RunSql(sql) = False Then
                     NeuenArtikelVkSpeichern = False
                     MsgBox("Preisupdate Vkliste fehlgeschlagen")
@@ -414,7 +412,7 @@ Public Class Preise
         Try
             Dim cmd As New SqlCommand
             Dim RohstoffzuschlagEinesArtikel As Double = 0
-            If IsStringLeer(m_HKZ) = False AndAlso IsStringLeer(m_BestellNr) = False Then
+            If UtilString.IsStringLeer(m_HKZ) = False AndAlso UtilString.IsStringLeer(m_BestellNr) = False Then
                 cmd.Connection = SqlConnector.GetSqlCon
                 cmd.CommandType = CommandType.StoredProcedure
                 cmd.CommandText = "Artikel_RohstoffPreis"

@@ -85,7 +85,7 @@ Partial Public Class Sätze
                             If UtilInt.NumLeer(Nummer) Then
                                 ' The insert stops here with a message when the article is not in
                                 ' Artikel, so a heating label never gets a row without an article.
-                                EvrovanMsgBox.Show("Der Artikel: " & BestellNr & " ist im Artikelstamm nicht angelegt. Speichern nicht möglich", EvrovanMsgBoxStyle.OkOnly)
+                                EvrovanMsgBox.Show("Der Artikel: " & BestellNr & " ist im Artikelstamm nicht angelegt. Speichern nicht möglich", EvrovanMsgBoxStyle.ButtonOKOnly)
                                 Return False
                             End If
                         End If

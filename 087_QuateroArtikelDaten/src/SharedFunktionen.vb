@@ -49,7 +49,7 @@ Public Class SharedFunktionen
         ' comparison ignores case.
         If (counter > 0) Or (Haupt_HKZ = Unter_HKZ And Haupt_BestellNummer = Unter_BestellNummer) Then 'Artikel ist bereits als Hauptartikel vorhanden
             If MitMeldung Then
-                EvrovanMsgBox.Show("Der von Ihnen gewählte Unterartikel ist bereits als Hauptartikel gespeichert - Unterartikel kann nicht hinzugefügt werden", EvrovanMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("Der von Ihnen gewählte Unterartikel ist bereits als Hauptartikel gespeichert - Unterartikel kann nicht hinzugefügt werden", EvrovanMsgBoxStyle.ButtonOKOnly)
             End If
             Return False
         End If
@@ -78,13 +78,13 @@ Public Class SharedFunktionen
                 For Each rw As DataRow In dt.Rows
                     Dim o = Artikel_GlobalVar.SqlConnector.DLookUp("Gelöscht", "Artikel", "HKZ='" & SqlText(rw("UnterHKZ")) & "' AND BestellNr='" & SqlText(rw("UnterBestellNr")) & "'")
                     If o Is Nothing Then
-                        If MitMeldung Then EvrovanMsgBox.Show("Der Unterartikel vom Händler:" & rw("UnterHKZ") & " mit der Bestellnummer:" & rw("UnterBestellNr") & " wurde nicht gefunden", EvrovanMsgBoxStyle.OkOnly, "Achtung - Fehler bei einem Unterartikel dieses Artikels")
+                        If MitMeldung Then EvrovanMsgBox.Show("Der Unterartikel vom Händler:" & rw("UnterHKZ") & " mit der Bestellnummer:" & rw("UnterBestellNr") & " wurde nicht gefunden", EvrovanMsgBoxStyle.ButtonOKOnly, "Achtung - Fehler bei einem Unterartikel dieses Artikels")
                         res = False
                         ' Stops at the first bad sub-article, so at most one message is shown.
                         Exit For
                     Else
                         If UtilBool.NZ(o) Then
-                            If MitMeldung Then EvrovanMsgBox.Show("Der Unterartikel vom Händler:" & rw("UnterHKZ") & " mit der Bestellnummer:" & rw("UnterBestellNr") & " befindet sch zur Zeit im Papierkorb", EvrovanMsgBoxStyle.OkOnly, "Achtung - Fehler bei einem Unterartikel dieses Artikels")
+                            If MitMeldung Then EvrovanMsgBox.Show("Der Unterartikel vom Händler:" & rw("UnterHKZ") & " mit der Bestellnummer:" & rw("UnterBestellNr") & " befindet sch zur Zeit im Papierkorb", EvrovanMsgBoxStyle.ButtonOKOnly, "Achtung - Fehler bei einem Unterartikel dieses Artikels")
                             res = False
                             Exit For
                         End If
@@ -208,7 +208,7 @@ Public Class SharedFunktionen
     Public Shared Sub DatenbankKomprimieren(Optional ProzentFreierPlatz As Integer = 10, Optional MeldungUnterdrücken As Boolean = False)
 
         If Not MeldungUnterdrücken Then
-            If EvrovanMsgBox.Show("Datenbank", EvrovanMsgBoxStyle.YesNo, "Komprimieren", "nicht komprimieren", "Artikel", "DBKomprimieren", "SQL Datenbank komprimieren") <> EvrovanMsgBoxResult.Yes Then Exit Sub
+            If EvrovanMsgBox.Show("Datenbank", EvrovanMsgBoxStyle.ButtonYesNo, "Komprimieren", "nicht komprimieren", "Artikel", "DBKomprimieren", "SQL Datenbank komprimieren") <> EvrovanMsgBoxResult.EvrovanYes Then Exit Sub
         End If
 
         Dim strDB As String = SqlConnect.GetConnectionString()
@@ -247,7 +247,7 @@ Public Class SharedFunktionen
 
                 m_objAsyncQrySuche.StartQuery("Suche läuft", False, True)
             Else
-                EvrovanMsgBox.Show("Der Datenbankname konnte nicht ermittelt werden, Komprimierung fehlgeschlagen", EvrovanMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("Der Datenbankname konnte nicht ermittelt werden, Komprimierung fehlgeschlagen", EvrovanMsgBoxStyle.ButtonOKOnly)
             End If
         Catch ex As Exception
             MsgBox("DB:" & strDB & " " & ex.ToString)
@@ -287,7 +287,7 @@ Public Class SharedFunktionen
 
         If Not UtilString.IsStringLeer(s) AndAlso MitMeldung Then
             s = "Fehlende Artikel aus Makro in Stamm: " & s
-            EvrovanMsgBox.Show(s, EvrovanMsgBoxStyle.OkOnly, "Artikel nicht mehr vorhanden")
+            EvrovanMsgBox.Show(s, EvrovanMsgBoxStyle.ButtonOKOnly, "Artikel nicht mehr vorhanden")
         End If
 
         ' True when no missing article was listed; the message appears only with MitMeldung.
@@ -372,7 +372,7 @@ Public Class SharedFunktionen
             mcmSuchfeldAufbau.Dispose()
             mcmSuchfeldAufbau = Nothing
             If MitMeldung Then
-                EvrovanMsgBox.Show("Die Suchtabelle wurde erfolgreich aufgebaut", EvrovanMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("Die Suchtabelle wurde erfolgreich aufgebaut", EvrovanMsgBoxStyle.ButtonOKOnly)
             End If
 
         Catch ex As Exception
@@ -384,7 +384,7 @@ Public Class SharedFunktionen
 
         If Not VorgabenVerwalten.globalVorgaben().Artikel_TextSucheAufgebaut Then
             ' The flag is set only when the user agrees to build the table.
-            If EvrovanMsgBox.Show("Damit Sie unsere neue Textsuche verwenden können, wird jetzt eine neue Suchtabelle aufgebaut (einmalig). Dieser Vorgang dauert < 1 Minute.", EvrovanMsgBoxStyle.YesNoVorgabe, "Suchtabelle aufbauen", "Abbruch (Textsuche nicht möglich)", "Textsuche aufbauen") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Damit Sie unsere neue Textsuche verwenden können, wird jetzt eine neue Suchtabelle aufgebaut (einmalig). Dieser Vorgang dauert < 1 Minute.", EvrovanMsgBoxStyle.ButtonYesNo, "Suchtabelle aufbauen", "Abbruch (Textsuche nicht möglich)", "Textsuche aufbauen") = EvrovanMsgBoxResult.EvrovanYes Then
                 Artikel_TextSucheAufbauen()
                 VorgabenVerwalten.globalVorgaben().Artikel_TextSucheAufgebaut = True
             End If

@@ -216,9 +216,9 @@ Public Class Statisik
                 grd.Columns("Stueck").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
                 grd.Columns("VerkaufGesamt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
                 grd.Columns("VerkaufGesamt").DefaultCellStyle.Format = "#####0.00 €"
-                ' Purchase prices and margins are only shown with the AbKasse right. Otherwise the
+                ' Purchase prices and margins are only shown with the EKPreise_ansehen right. Otherwise the
                 ' four columns are hidden and listed in EvrovanDGVColsNotInvisible.
-                If Not ZugriffRecht.Berechtigt(Basis.ZugriffRecht.ZurgriffsRechtTyp.AbKasse) Then
+                If Not ZugriffRecht.Berechtigt(Basis.ZugriffRecht.ZurgriffsRechtTyp.EKPreise_ansehen) Then
                     grd.Columns("Einkauf").Visible = False
                     grd.Columns("EinkaufGesamt").Visible = False
                     grd.Columns("ZuAbschlag").Visible = False
@@ -244,7 +244,7 @@ Public Class Statisik
                     grdSummen.DataGridViewFooterCells("Stueck").Style.Format = "#,##0.00"
                     ' Footer sums for purchase values follow the same right as the columns, so
                     ' hidden figures never show up as totals.
-                    If ZugriffRecht.Berechtigt(Basis.ZugriffRecht.ZurgriffsRechtTyp.AbKasse) Then
+                    If ZugriffRecht.Berechtigt(Basis.ZugriffRecht.ZurgriffsRechtTyp.EKPreise_ansehen) Then
                         grdSummen.DataGridViewFooterCells("ZuAbschlag").SummeBilden = True
                         grdSummen.DataGridViewFooterCells("ZuAbschlag").Style.Format = "#,##0.00"
                         grdSummen.DataGridViewFooterCells("EinkaufGesamt").SummeBilden = True

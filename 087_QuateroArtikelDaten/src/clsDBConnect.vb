@@ -17,7 +17,7 @@ Public Class clsDBConnect
         ' The threshold defaults to 0, so any non-negative level, including the default, is
         ' logged.
         If Level >= intAusgabeLevelArtikel Then
-            Call Quatero.Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.KUNDEN_DATEN, T)
+            Call Quatero.Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.Artikel, T)
         End If
     End Sub
 

@@ -80,7 +80,7 @@ Partial Class Artikel_Bilder
         Me.BildMinus.Location = New System.Drawing.Point(34, 148)
         Me.BildMinus.Name = "BildMinus"
         Me.BildMinus.Size = New System.Drawing.Size(26, 24)
-        Me.BildMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.BildMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.BildMinus.EvrovanClickOnEnter = False
         Me.BildMinus.EvrovanImageKey = ""
         Me.BildMinus.TabIndex = 28
@@ -93,7 +93,7 @@ Partial Class Artikel_Bilder
         Me.BildPlus.Location = New System.Drawing.Point(7, 148)
         Me.BildPlus.Name = "BildPlus"
         Me.BildPlus.Size = New System.Drawing.Size(26, 24)
-        Me.BildPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.BildPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.BildPlus.EvrovanClickOnEnter = False
         Me.BildPlus.EvrovanImageKey = ""
         Me.BildPlus.TabIndex = 27

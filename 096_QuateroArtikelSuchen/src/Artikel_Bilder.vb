@@ -69,7 +69,7 @@ Partial Public Class Artikel_Bilder
     Private Sub BildDazu(Optional ByVal Dateiname As String = "", Optional ByVal MitFrage As Boolean = True, Optional ByVal BildGleichAnzeigen As Boolean = True)
         Dim Soll As Boolean
         If MitFrage = True Then
-            Soll = CBool(EvrovanMsgBox.Show("Neues Bild Artikel zuweisen", EvrovanMsgBoxStyle.Ja_Nein, "Neues Bild", "Kein Bild", "Artikel_Bilder", "Suchen"))
+            Soll = CBool(EvrovanMsgBox.Show("Neues Bild Artikel zuweisen", EvrovanMsgBoxStyle.ButtonYesNo, "Neues Bild", "Kein Bild", "Artikel_Bilder", "Suchen"))
         Else
             Soll = True
         End If
@@ -107,7 +107,7 @@ Partial Public Class Artikel_Bilder
 
     Private Sub BildLöschen()
         Dim SoLöschen As Boolean
-        SoLöschen = CBool(EvrovanMsgBox.Show("Aktuelles Bild löschen", EvrovanMsgBoxStyle.coJa_coNein, "Löschen", "Nicht löschen", "Artikel_Bilder", "löschen"))
+        SoLöschen = CBool(EvrovanMsgBox.Show("Aktuelles Bild löschen", EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Nicht löschen", "Artikel_Bilder", "löschen"))
         If SoLöschen = True Then
             If grdBilder.SelectedRows.Count > 0 Then
                 ' A row without an ID becomes 0 here, and NumLeer then treats it as no selection.
@@ -117,7 +117,7 @@ Partial Public Class Artikel_Bilder
                     Artikel_GlobalVar.SqlConnector.RunSql(strSQL)
                     grdBilderSetzen()
                 Else
-                    EvrovanMsgBox.Show("Es wurde kein Bild ausgewählt", EvrovanMsgBoxStyle.OK, "löschen nicht möglich")
+                    EvrovanMsgBox.Show("Es wurde kein Bild ausgewählt", EvrovanMsgBoxStyle.ButtonOKOnly, "löschen nicht möglich")
                 End If
             End If
 

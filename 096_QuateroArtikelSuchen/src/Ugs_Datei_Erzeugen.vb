@@ -171,7 +171,7 @@ Public Class Ugs_Datei_Erzeugen
             theUgs.Close()
             'Die Datei ist entweder geöffnet
             'Oder es wurde ein neues Ergebnis erstellt.
-            EvrovanMsgBox.Show("Verarbeitung abgeschlossen", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Verarbeitung abgeschlossen", EvrovanMsgBoxStyle.ButtonOKOnly)
 
         End If
 

@@ -37,6 +37,12 @@ Namespace Global.Microsoft.Office.Interop.Excel
             End Set
         End Property
 
+        ''' <summary>Closes every workbook; unsaved ones are dropped.</summary>
+        Public Sub Quit()
+            Workbooks.List.Clear()
+            Workbooks.Active = Nothing
+        End Sub
+
     End Class
 
     Public Class Workbooks
@@ -50,7 +56,7 @@ Namespace Global.Microsoft.Office.Interop.Excel
         End Property
 
         Public Function Add() As Workbook
-            Active = New Workbook
+            Active = New Workbook With {.Owner = Me}
             List.Add(Active)
             Return Active
         End Function
@@ -73,7 +79,21 @@ Namespace Global.Microsoft.Office.Interop.Excel
 
     Public Class Workbook
         Friend ReadOnly Sheet As New Worksheet
+        Friend Owner As Workbooks
         Public Property FullName As String
+
+        ''' <summary>A workbook holds one sheet: any index gives it.</summary>
+        Public ReadOnly Property Worksheets(ByVal Index As Object) As Worksheet
+            Get
+                Return Sheet
+            End Get
+        End Property
+
+        ''' <summary>Takes the workbook out of the application's list without saving it.</summary>
+        Public Sub Close()
+            Owner.List.Remove(Me)
+            If Owner.Active Is Me Then Owner.Active = Owner.List.LastOrDefault()
+        End Sub
 
         Public ReadOnly Property ActiveSheet As Object
             Get
@@ -107,6 +127,13 @@ Namespace Global.Microsoft.Office.Interop.Excel
         Friend ReadOnly Values As New Dictionary(Of Tuple(Of Integer, Integer), Object)
         Friend ReadOnly Formats As New Dictionary(Of Tuple(Of Integer, Integer), String)
         Friend ReadOnly Fonts As New Dictionary(Of Tuple(Of Integer, Integer), Font)
+
+        ''' <summary>The sheet's cells: Cells(row, column) gives one.</summary>
+        Public ReadOnly Property Cells As Range
+            Get
+                Return New Range(Me, 1, 1)
+            End Get
+        End Property
 
         ''' <summary>A single cell address such as "A1" or "C12".</summary>
         Public Function Range(ByVal Cell1 As String) As Range

@@ -84,7 +84,7 @@ Public Class Engine
     End Function
 
     Private Function InScope(script As TSqlScript, scope As Dictionary(Of String, Var), inProcedure As Boolean, body As Action) As Integer
-        Dim saved = (Tokens, Rules, Vars, InProc, NoCount)
+        Dim saved = (Tokens, Rules, Vars, InProc, NoCount, FmtOnly, BrowseInfo)
         Tokens = script.ScriptTokenStream : Rules = CollectRules(script) : Vars = scope : InProc = inProcedure
         Try
             body()
@@ -93,7 +93,7 @@ Public Class Engine
             Return r.Status
         Finally
             Tokens = saved.Tokens : Rules = saved.Rules : Vars = saved.Vars : InProc = saved.InProc
-            If inProcedure Then NoCount = saved.NoCount ' SET options of a procedure end with it
+            If inProcedure Then NoCount = saved.NoCount : FmtOnly = saved.FmtOnly : BrowseInfo = saved.BrowseInfo ' SET options of a procedure end with it
         End Try
     End Function
 

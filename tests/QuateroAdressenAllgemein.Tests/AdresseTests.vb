@@ -7,6 +7,7 @@ Public Class AdresseTests
     Implements IClassFixture(Of ServerFixture)
 
     Public Sub New(server As ServerFixture)
+        Quatero.Basis.App.IsTest = True   ' the user comes from the program, not from an Access host
     End Sub
 
     Private Shared Function NeueAdresse(suchName As String) As Adresse

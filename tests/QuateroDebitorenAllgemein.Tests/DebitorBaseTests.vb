@@ -7,6 +7,7 @@ Public Class DebitorBaseTests
     Implements IClassFixture(Of ServerFixture)
 
     Public Sub New(server As ServerFixture)
+        Quatero.Basis.App.IsTest = True   ' the user comes from the program, not from an Access host
     End Sub
 
     Private Shared Sub Buchen(rechNr As String, konto As DebitorEvrovanKonto, betrag As Double, Optional eigenesVorzeichen As Boolean = False)

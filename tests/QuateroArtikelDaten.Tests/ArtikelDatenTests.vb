@@ -1,0 +1,90 @@
+Imports Quatero.Artikel.Daten
+Imports Quatero.Artikel.Suchen
+Imports Quatero.Basis.Datenbank
+Imports Xunit
+
+''' <summary>Articles read by the data layer (087) and found by the search (096), on the SQL Server stand-in.</summary>
+Public Class ArtikelDatenTests
+    Implements IClassFixture(Of ServerFixture)
+
+    Public Sub New(server As ServerFixture)
+        ' As the program hands its connection to the part's TableAdapters.
+        clsDBConnect.SetDBConnectString(SqlConnect.ConnectionString)
+    End Sub
+
+    Private Shared Sub Artikel(HKZ As String, BestellNr As String, Text1 As String, Brutto As Double, RabattGr As String)
+        Dim Neu As New ArtikelSatzVerarbeiten With {.DatenSourceFürOpenFestlegen = Sätze.DatenSourceBeimLesen.Artikel}
+        With Neu.m_ArtikelSatz
+            .HKZ = HKZ : .BestellNr = BestellNr : .Text1 = Text1 : .Brutto = Brutto : .RabattGr = RabattGr : .MengenEinheit = "m"
+        End With
+        Assert.True(Neu.AddArtikel())
+    End Sub
+
+    <Fact>
+    Public Sub AnArticleIsReadWithItsDiscountGroup()
+        Dim Gruppen As New RabattGruppenTableAdapters.RabattGruppenTableAdapter
+        Gruppen.Insert("0001", "R1", "Kabel", "A", 30, 0, 12, "Z1", 1, 25, "Z2")
+        Artikel("0001", "4711", "NYM-J 3x1,5", 99.5, "R1")
+
+        Dim Gelesen As New ArtikelSatzVerarbeiten With {.DatenSourceFürOpenFestlegen = Sätze.DatenSourceBeimLesen.Artikel}
+        Assert.Equal(1, Gelesen.OpenArtikel("0001", "4711"))
+        Assert.True(Gelesen.ReadFirst())
+        Dim Satz = Gelesen.m_ArtikelSatz
+        Assert.Equal({"NYM-J 3x1,5", "m", "R1"}, {Satz.Text1, Satz.MengenEinheit, Satz.RabattGr})
+        Assert.Equal(99.5, CDbl(Satz.Brutto))
+        Dim Gruppe = Gruppen.GetData().Single(Function(r) r.HKZ = Satz.HKZ AndAlso r.Nummer = Satz.RabattGr)
+        Assert.Equal({30.0, 12.0, 25.0}, {Gruppe.Rabatt, Gruppe.Zuschlag, Gruppe.ZuschlagKleinteile})
+    End Sub
+
+    <Fact>
+    Public Sub AnArticleIsFoundByTheSearch()
+        Call New RabattGruppenTableAdapters.RabattGruppenTableAdapter().Insert("0002", "R7", "Rohr", "A", 10, 0, 20, "Z7", 1, 40, "Z8")
+        Artikel("0002", "100", "Rohr 15", 3.2, "R7")
+        Artikel("0002", "200", "Rohr 22", 4.8, "R7")
+        Artikel("0003", "200", "Bogen 22", 1.1, "")
+
+        Dim S As New Suche With {.HKZ = "0002", .SuchIndex = ArtikelSuche.SuchIndexe.cnstBestellNrSuche, .Suchbegriff = "200",
+                                 .Suchart = ArtikelSuchenStored.enumSuchRichtung.Exakt, .AnzahlSaetze = 10}
+        S.StartSatzSuche()
+        Assert.Equal(1, S.AnzahlSaetze)
+        Assert.Equal({"0002", "200", "Rohr 22", "Z7", "Z8"}, {S.ArtikelSatz.HKZ, S.ArtikelSatz.BestellNr, S.ArtikelSatz.Text1,
+                     S.ArtikelSatz.Rab_ZuschlagGruppeAuftrag, S.ArtikelSatz.Rab_ZuschlagGruppeKleinteile})
+        Assert.Equal(4.8, CDbl(S.ArtikelSatz.Brutto))
+        Assert.False(S.UnterArtikel.Vorhanden)
+
+        ' Without a dealer every dealer's article of that number is found.
+        S.HKZ = ""
+        S.AnzahlSaetze = 10
+        S.StartSatzSuche()
+        Assert.Equal(2, S.AnzahlSaetze)
+
+        ' By its ID, as the basket (023) asks for an article.
+        Dim NachNummer As New Suche(S.ArtikelSatz.ArtikelID)
+        NachNummer.StartSatzSuche(False)
+        Assert.Equal(S.ArtikelSatz.Text1, NachNummer.ArtikelSatz.Text1)
+
+        NachNummer = New Suche(999999)
+        NachNummer.StartSatzSuche(False)
+        Assert.Equal(0, NachNummer.AnzahlSaetze)
+        Assert.Null(NachNummer.ArtikelSatz)
+    End Sub
+
+    <Fact>
+    Public Sub ADoozerOrderIsImportedFromItsSheet()
+        Dim Datei As String = IO.Path.Combine(IO.Path.GetTempPath(), "Doozer_" & Guid.NewGuid().ToString("N") & ".csv")
+        IO.File.WriteAllLines(Datei, {"Auftragsnummer:;A-17", "Adresse:;Hauptstr. 5, 12345 Musterstadt", "Positionsnr.",
+            "4711;x;Fliesen verlegen;;L;;3;m2;;150", ";;Nur ein Hinweis", ";;;;;;;;Auftragssumme brutto:;150"})
+        Dim Import As New Doozer_Positionen_Import("0009") With {.DateiName = Datei}
+        Assert.Equal(2, Import.ArtikelUGS_DoozerCSV_Einlesen())
+
+        Dim ProgID As String = SharedFunktionen.GetProgId()
+        Dim Pos = SqlConnect.OpenDataset("SELECT * FROM ArtikelUGS WHERE ProgID='" & ProgID & "' ORDER BY ID").Tables(0).Rows
+        Assert.Equal({"4711", "Fliesen verlegen", "m2"}, {Pos(0)!BestellNr, Pos(0)!Text1, Pos(0)!MengenEinheit})
+        ' The price is the total divided by the quantity; a row with text only is a text position.
+        Assert.Equal({3.0, 50.0, 0.0}, {CDbl(Pos(0)!Menge), CDbl(Pos(0)!Brutto), CDbl(Pos(0)!KZ)})
+        Assert.Equal({121.0, 0.0}, {CDbl(Pos(1)!KZ), CDbl(Pos(1)!Menge)})
+        Dim Kopf = SqlConnect.OpenDataset("SELECT * FROM Doozer_AuftragKopf WHERE ProgID='" & ProgID & "'").Tables(0).Rows(0)
+        Assert.Equal({"A-17", "Hauptstr. 5", "Musterstadt"}, {Kopf!Auftragsnummer, Kopf!Adresse_Strasse, Kopf!Adresse_Ort})
+    End Sub
+
+End Class
