@@ -4,8 +4,7 @@ Imports System.Runtime.InteropServices
 
 Imports Quatero.Basis
 
-<ClassInterface(ClassInterfaceType.None), _
-ComClass()> _
+<ComClass()> _
 Public Class evrovanPositionInfoAnzeige
 
     ' A creatable COM class must have a Public Sub New() 

@@ -19,9 +19,12 @@ Module Program
                 Dim datei = IO.Path.Combine(IO.Path.GetDirectoryName(args(0)), New AssemblyName(e.Name).Name & ".dll")
                 Return If(IO.File.Exists(datei), Assembly.LoadFrom(datei), Nothing)
             End Function
-        Dim access As Object = CreateObject("Access.Application")
-        Dim klasse As Object = Activator.CreateInstance(teil.GetType(args(1), True))
         Dim verbindung As String = GetSetting("Evrovan", "Pfade", "ODBC_Connect", "")
+        ' The macros of the front end's database that the parts call back.
+        Dim access As Microsoft.Office.Interop.Access.Application = CreateObject("Access.Application")
+        access.Makros("AccessGetADOConnection") = Function(a) verbindung
+        access.Makros("GetAccessCurrentProject") = Function(a) IO.Path.GetDirectoryName(IO.Path.GetFullPath(args(0)))
+        Dim klasse As Object = Activator.CreateInstance(teil.GetType(args(1), True))
         For Each init In {"Init", "setAccessObject", "setConnectionString"}
             Dim m As MethodInfo = klasse.GetType.GetMethod(init)
             If m IsNot Nothing Then
