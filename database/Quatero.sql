@@ -4051,3 +4051,79 @@ CREATE TABLE [dbo].[TmpDruck_PosWahl_WPF] (
     CONSTRAINT [PK_TmpDruck_PosWahl_WPF] PRIMARY KEY ([ProgID], [AuftragNr], [AuftragStatus], [SonstKey], [LfdNummer])
 );
 GO
+
+-- 053_QuateroStatistik (the dashboard, StatistikFunktionen): the evaluations to choose from, their
+-- column formats, and the result rows that Chef_Umsatz writes per ProgID and panel (AuswertungNr).
+-- Zeitraum: 1 this week, 2 this month, 4 this year, 8 last week, 16 last month, 32 last year, 64 all.
+CREATE TABLE Chef_Statistiken_Überschriften (
+    [Chef_ID] int NOT NULL PRIMARY KEY, [SpaltenFormat] nvarchar(15) NULL)
+GO
+CREATE TABLE Chef_Statistiken (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] nvarchar(100) NULL, [ProgTeil] nvarchar(2) NULL,
+    [Zeitraum] int NULL, [VorgangsArt] int NULL, [GruppierenNach] nvarchar(20) NULL, [Überschrift] int NULL)
+GO
+CREATE TABLE Chef_Desk_Kopf (
+    [ProgID] varchar(50) NOT NULL, [AuswertungNr] int NOT NULL, [StatistikID] int NULL, [Bezeichnung] nvarchar(100) NULL,
+    [VonDatum] datetime NULL, [BisDatum] datetime NULL, PRIMARY KEY ([ProgID], [AuswertungNr]))
+GO
+CREATE TABLE Chef_Desk_Detail (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProgID] varchar(50) NOT NULL, [AuswertungNr] int NOT NULL, [LfdNr] int NULL,
+    [Bezeichnung01] nvarchar(100) NULL, [Bezeichnung02] nvarchar(100) NULL, [Bezeichnung03] nvarchar(100) NULL, [Bezeichnung04] nvarchar(100) NULL,
+    [Feld01] float NULL, [Feld02] float NULL, [Feld03] float NULL, [Feld04] float NULL,
+    [Feld05] float NULL, [Feld06] float NULL, [Feld07] float NULL, [Feld08] float NULL)
+GO
+-- Chef_Umsatz: the turnover of the debtor invoices (DebiVerw_Rechnungen, DruckBetrag) in the
+-- evaluation's period, one row per group (GruppierenNach: ART = invoice source Regie/Projekt,
+-- MONAT = month, KUNDE = customer number): Feld01 the number of invoices, Feld02 their sum.
+-- The rows replace the panel's earlier ones and are returned in the grid's column order.
+CREATE PROCEDURE [dbo].[Chef_Umsatz] @ProgID varchar(50), @AuswertungNr int, @StatistikId int
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Zeitraum int, @Gruppe nvarchar(20), @Bez nvarchar(100), @Heute datetime, @Von datetime, @Bis datetime
+    SELECT @Zeitraum = ISNULL(Zeitraum, 4), @Gruppe = ISNULL(GruppierenNach, 'ART'), @Bez = Bezeichnung FROM Chef_Statistiken WHERE ID = @StatistikId
+    SET @Heute = CONVERT(datetime, CONVERT(varchar(10), GETDATE(), 112))
+    IF @Zeitraum = 1 OR @Zeitraum = 8
+    BEGIN
+        SET @Von = DATEADD(day, 1 - DATEPART(weekday, @Heute), @Heute)
+        IF @Zeitraum = 8 SET @Von = DATEADD(day, -7, @Von)
+        SET @Bis = DATEADD(day, 7, @Von)
+    END
+    ELSE IF @Zeitraum = 2 OR @Zeitraum = 16
+    BEGIN
+        SET @Von = DATEADD(day, 1 - DAY(@Heute), @Heute)
+        IF @Zeitraum = 16 SET @Von = DATEADD(month, -1, @Von)
+        SET @Bis = DATEADD(month, 1, @Von)
+    END
+    ELSE IF @Zeitraum = 64
+    BEGIN
+        SET @Von = '19800101'
+        SET @Bis = DATEADD(day, 1, @Heute)
+    END
+    ELSE
+    BEGIN
+        SET @Von = DATEADD(year, YEAR(@Heute) - 1900, '19000101')
+        IF @Zeitraum = 32 SET @Von = DATEADD(year, -1, @Von)
+        SET @Bis = DATEADD(year, 1, @Von)
+    END
+
+    DELETE FROM Chef_Desk_Kopf WHERE ProgID = @ProgID AND AuswertungNr = @AuswertungNr
+    DELETE FROM Chef_Desk_Detail WHERE ProgID = @ProgID AND AuswertungNr = @AuswertungNr
+    INSERT INTO Chef_Desk_Kopf (ProgID, AuswertungNr, StatistikID, Bezeichnung, VonDatum, BisDatum)
+    VALUES (@ProgID, @AuswertungNr, @StatistikId, @Bez, @Von, DATEADD(day, -1, @Bis))
+    INSERT INTO Chef_Desk_Detail (ProgID, AuswertungNr, LfdNr, Bezeichnung01, Feld01, Feld02)
+    SELECT @ProgID, @AuswertungNr, 0, g.Gruppe, COUNT(*), SUM(g.Betrag)
+    FROM (SELECT CASE WHEN @Gruppe = 'MONAT' THEN CONVERT(varchar(7), RechDatum, 120)
+                      WHEN @Gruppe = 'KUNDE' THEN CAST(KdNr AS varchar(10))
+                      WHEN RechnungVon = 0 THEN 'Regie' WHEN RechnungVon = 1 THEN 'Projekt' ELSE 'Sonstige' END AS Gruppe,
+                 ISNULL(DruckBetrag, 0) AS Betrag
+          FROM DebiVerw_Rechnungen WHERE RechDatum >= @Von AND RechDatum < @Bis) g
+    GROUP BY g.Gruppe ORDER BY g.Gruppe
+    UPDATE Chef_Desk_Detail SET LfdNr = (SELECT COUNT(*) FROM Chef_Desk_Detail d WHERE d.ProgID = @ProgID AND d.AuswertungNr = @AuswertungNr AND d.ID <= Chef_Desk_Detail.ID)
+    WHERE ProgID = @ProgID AND AuswertungNr = @AuswertungNr
+
+    SELECT ID, ProgID, AuswertungNr, LfdNr, Bezeichnung01, Bezeichnung02, Bezeichnung03, Bezeichnung04,
+           Feld01, Feld02, Feld03, Feld04, Feld05, Feld06, Feld07, Feld08
+    FROM Chef_Desk_Detail WHERE ProgID = @ProgID AND AuswertungNr = @AuswertungNr ORDER BY LfdNr
+END
+GO

@@ -246,7 +246,7 @@ Imports System.Runtime.InteropServices
             Case "Kapitel"
                 NodeType = enuType.Kapitel
                 evrovanZeilentyp = Export.GetQuateroZeilentyp(GlobalVar.ExportVarianten.GewählteExportVariante.KapitelExportArt)
-                If GlobalVar.ExportVarianten.GewählteExportVariante.KapitelExportArt = Export.TypExportMöglichkeiten.NurEinzelpos Then
+                If GlobalVar.ExportVarianten.GewählteExportVariante.KapitelExportArt = Export.TypExportMöglichkeiten.AlsBeschreibungsposition Then
                     evrovanMenge = 0
                 End If
 
@@ -256,13 +256,13 @@ Imports System.Runtime.InteropServices
             Case "Baugruppe"
                 NodeType = enuType.Baugruppe
                 evrovanZeilentyp = Export.GetQuateroZeilentyp(GlobalVar.ExportVarianten.GewählteExportVariante.BaugruppeExportArt)
-                If GlobalVar.ExportVarianten.GewählteExportVariante.BaugruppeExportArt = Export.TypExportMöglichkeiten.NurEinzelpos Then
+                If GlobalVar.ExportVarianten.GewählteExportVariante.BaugruppeExportArt = Export.TypExportMöglichkeiten.AlsBeschreibungsposition Then
                     evrovanMenge = 0
                 End If
 
             Case "BaugruppeUnterteilung"
                 NodeType = enuType.BaugruppeUnterteilung
-                If GlobalVar.ExportVarianten.GewählteExportVariante.BaugruppeExportArt = Export.TypExportMöglichkeiten.NurEinzelpos Then
+                If GlobalVar.ExportVarianten.GewählteExportVariante.BaugruppeExportArt = Export.TypExportMöglichkeiten.AlsBeschreibungsposition Then
                     evrovanMenge = 0
                 End If
 
@@ -271,7 +271,7 @@ Imports System.Runtime.InteropServices
                 ' Component and service rows always get line type 0, whatever export variant is
                 ' chosen.
                 evrovanZeilentyp = 0
-                If GlobalVar.ExportVarianten.GewählteExportVariante.BauelementLeistungExportArt = Export.TypExportMöglichkeiten.BauleistungAlsLV Then
+                If GlobalVar.ExportVarianten.GewählteExportVariante.BauelementLeistungExportArt = Export.TypExportMöglichkeiten.BauelementAlsPaketanfang_LeistungAlsPaketpos Then
                     ' Kennung is 4 only for this export variant; otherwise it keeps its default 0.
                     evrovanKennung = 4
                 End If
@@ -282,7 +282,7 @@ Imports System.Runtime.InteropServices
             Case "Leistung"
                 NodeType = enuType.Leistung
                 evrovanZeilentyp = 0
-                If GlobalVar.ExportVarianten.GewählteExportVariante.BauelementLeistungExportArt = Export.TypExportMöglichkeiten.Baugruppenunterpositionen Then
+                If GlobalVar.ExportVarianten.GewählteExportVariante.BauelementLeistungExportArt = Export.TypExportMöglichkeiten.BauelementAlsPosition_LeistungAlsUnterpos Then
                     evrovanUnterPosition = True
                 End If
 

@@ -76,7 +76,7 @@ Partial Class evrovanRALDERELLeistungAnzeige
         Me.QualiDGV.EvrovanDGVColsNotInvisible = Nothing
         Me.QualiDGV.EvrovanDGVEditColumns = Nothing
         Me.QualiDGV.EvrovanDGVRegistryKey = ""
-        Me.QualiDGV.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Sync
+        Me.QualiDGV.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.QualiDGV.EvrovanDGVShowColumnsMenue = False
         Me.QualiDGV.EvrovanEnableSystemContextMenu = False
         Me.QualiDGV.TabIndex = 9
@@ -145,7 +145,7 @@ Partial Class evrovanRALDERELLeistungAnzeige
         Me.LeistungsDaten.EvrovanDGVColsNotInvisible = Nothing
         Me.LeistungsDaten.EvrovanDGVEditColumns = Nothing
         Me.LeistungsDaten.EvrovanDGVRegistryKey = ""
-        Me.LeistungsDaten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Sync
+        Me.LeistungsDaten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.LeistungsDaten.EvrovanDGVShowColumnsMenue = False
         Me.LeistungsDaten.TabIndex = 26
         '

@@ -30,7 +30,7 @@ Public Class evrovanRALDERELLeistungAnzeige
         LeistungsDaten.Columns("MultiGrundLohnminuten").Visible = Not LeistungNode.IstGrundwert
         LeistungsDaten.Columns("ErgLohnmin").Visible = Not LeistungNode.IstGrundwert
 
-        LeistungsDaten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Local
+        LeistungsDaten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidth
         LeistungsDaten.EvrovanDGVRegistryKey = "RALDERELLeistungGridBearbeiten"
         LeistungsDaten.LoadOptions()
 
@@ -71,13 +71,13 @@ Public Class evrovanRALDERELLeistungAnzeige
         CBouterAusführung.ValueMember = "Ausführung"
         CBouterAusführung.DisplayMember = "Ausführung"
 
-        LeistungsDaten.SetColumnFormat("GrundLohnminuten", Quatero.Controls.EvrovanDataGridViewColumnFormat.Number_2)
+        LeistungsDaten.SetColumnFormat("GrundLohnminuten", Quatero.Controls.EvrovanDataGridViewColumnFormat.Betrag)
         LeistungsDaten.Columns("GrundLohnminuten").ValueType = GetType(Double)
-        LeistungsDaten.SetColumnFormat("MultiGrundlohnminuten", Quatero.Controls.EvrovanDataGridViewColumnFormat.Number_2)
+        LeistungsDaten.SetColumnFormat("MultiGrundlohnminuten", Quatero.Controls.EvrovanDataGridViewColumnFormat.Betrag)
         LeistungsDaten.Columns("MultiGrundlohnminuten").ValueType = GetType(Double)
         LeistungsDaten.Columns("ErgLohnmin").ValueType = GetType(Double)
-        LeistungsDaten.SetColumnFormat("ErgLohnmin", Quatero.Controls.EvrovanDataGridViewColumnFormat.Number_2)
-        LeistungsDaten.SetColumnFormat("Lohnminuten", Quatero.Controls.EvrovanDataGridViewColumnFormat.Number_2)
+        LeistungsDaten.SetColumnFormat("ErgLohnmin", Quatero.Controls.EvrovanDataGridViewColumnFormat.Betrag)
+        LeistungsDaten.SetColumnFormat("Lohnminuten", Quatero.Controls.EvrovanDataGridViewColumnFormat.Betrag)
         LeistungsDaten.Columns("Lohnminuten").ValueType = GetType(Double)
 
         If objLeistungNode.IstGrundwert Then
@@ -132,7 +132,7 @@ Public Class evrovanRALDERELLeistungAnzeige
         QualiDGV.Height = 0
         Me.Height = HPanel.Top + HPanel.Height
         ' The Local option was only needed for LoadOptions above.
-        LeistungsDaten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Sync
+        LeistungsDaten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         ' Clearing the current cell keeps the row from appearing selected after it loads.
         LeistungsDaten.CurrentCell = Nothing
 
@@ -230,7 +230,7 @@ Public Class evrovanRALDERELLeistungAnzeige
         If Not (blnBeimDatenLaden) Then
 
             If LeistungsDaten.ColumnHeadersVisible Then
-                LeistungsDaten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Local
+                LeistungsDaten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidth
                 LeistungsDaten.EvrovanDGVRegistryKey = "RALDERELLeistungGridBearbeiten"
                 LeistungsDaten.SaveOptions()
             End If

@@ -62,7 +62,7 @@ Partial Class frmBauelementBearbeiten
     Me.cmdSpeichern.Location = New System.Drawing.Point(526, 25)
     Me.cmdSpeichern.Name = "cmdSpeichern"
     Me.cmdSpeichern.Size = New System.Drawing.Size(105, 32)
-    Me.cmdSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Große_Schaltfläche
+    Me.cmdSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
     Me.cmdSpeichern.EvrovanClickOnEnter = False
     Me.cmdSpeichern.EvrovanImageKey = "Speichern"
     Me.cmdSpeichern.TabIndex = 14
@@ -82,7 +82,7 @@ Partial Class frmBauelementBearbeiten
     Me.QualiDGV.EvrovanDGVColsNotInvisible = Nothing
     Me.QualiDGV.EvrovanDGVEditColumns = Nothing
     Me.QualiDGV.EvrovanDGVRegistryKey = ""
-    Me.QualiDGV.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.RegisteredCols
+    Me.QualiDGV.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndVisible
     Me.QualiDGV.TabIndex = 8
     '
     'QualiID
@@ -178,7 +178,7 @@ Partial Class frmBauelementBearbeiten
     Me.EvrovanTextBox1.EvrovanDataBoundProzentBox = False
     Me.EvrovanTextBox1.EvrovanFormatEnabled = False
     Me.EvrovanTextBox1.EvrovanFormatString = "#,##0.00"
-    Me.EvrovanTextBox1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.as_Text
+    Me.EvrovanTextBox1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
     Me.EvrovanTextBox1.EvrovanOnFocusCursorOnTextEnd = False
     Me.EvrovanTextBox1.EvrovanProzentAusgabeAktivieren = False
     Me.EvrovanTextBox1.EvrovanProzentText = "0,00000"
@@ -191,7 +191,7 @@ Partial Class frmBauelementBearbeiten
     Me.cmdOK.Location = New System.Drawing.Point(522, 387)
     Me.cmdOK.Name = "cmdOK"
     Me.cmdOK.Size = New System.Drawing.Size(105, 32)
-    Me.cmdOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Große_Schaltfläche
+    Me.cmdOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
     Me.cmdOK.EvrovanClickOnEnter = False
     Me.cmdOK.EvrovanImageKey = "OK"
     Me.cmdOK.TabIndex = 16

@@ -39,7 +39,7 @@ Partial Class frmDatenbankWählen
         Me.cmdAbbruch.Location = New System.Drawing.Point(416, 107)
         Me.cmdAbbruch.Name = "cmdAbbruch"
         Me.cmdAbbruch.Size = New System.Drawing.Size(105, 32)
-        Me.cmdAbbruch.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SmallTextSmallImageUp
+        Me.cmdAbbruch.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdAbbruch.EvrovanClickOnEnter = False
         Me.cmdAbbruch.EvrovanImageKey = ""
         Me.cmdAbbruch.TabIndex = 0
@@ -54,7 +54,7 @@ Partial Class frmDatenbankWählen
         Me.cmdSpeichern.Location = New System.Drawing.Point(305, 107)
         Me.cmdSpeichern.Name = "cmdSpeichern"
         Me.cmdSpeichern.Size = New System.Drawing.Size(105, 32)
-        Me.cmdSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SmallTextSmallImageUp
+        Me.cmdSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdSpeichern.EvrovanClickOnEnter = False
         Me.cmdSpeichern.EvrovanImageKey = "Speichern"
         Me.cmdSpeichern.TabIndex = 1

@@ -19,8 +19,8 @@ Public Class frmDatenbankWählen
 
     Private Sub EvrovanButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSpeichern.Click
         ' Both paths are saved exactly as typed; this code does not check that the files exist.
-        Quatero.Basis.Registry.Reg.SetRootKey(Reg.RegKey.RALDEREL_Data, Me.NameDatenbankdatei.Text)
-        Quatero.Basis.Registry.Reg.SetRootKey(Reg.RegKey.RALDEREL_Secure, Me.NameSicherheitsdatei.Text)
+        Reg.SetRootKey(Reg.RegKey.RALDEREL_Data, Me.NameDatenbankdatei.Text)
+        Reg.SetRootKey(Reg.RegKey.RALDEREL_Secure, Me.NameSicherheitsdatei.Text)
         Me.Close()
     End Sub
 
@@ -169,7 +169,7 @@ Public Class frmDatenbankWählen
 
             Me.Cursor = Cursors.Default
             ' Once this is set, later transfers ask before deleting existing data.
-            Quatero.Basis.Registry.Reg.SetRootKey(Reg.RegKey.UseSQLServer, "1")
+            Reg.SetRootKey(Reg.RegKey.UseSQLServer, "1")
         End If
     End Sub
 

@@ -126,7 +126,7 @@ Partial Class frmHaupt
         Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = Nothing
-        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.NoSave
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.EvrovanSplitContainer1.TabIndex = 0
         '
         'Label2
@@ -158,7 +158,7 @@ Partial Class frmHaupt
         Me.EvrovanSplitContainer2.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer2.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer2.EvrovanSCSplitterRegistryKey = Nothing
-        Me.EvrovanSplitContainer2.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.NoSave
+        Me.EvrovanSplitContainer2.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.EvrovanSplitContainer2.TabIndex = 0
         '
         'ContainerSuchenBaum
@@ -182,7 +182,7 @@ Partial Class frmHaupt
         Me.ContainerSuchenBaum.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.ContainerSuchenBaum.EvrovanSCPanel2MinSize = 25
         Me.ContainerSuchenBaum.EvrovanSCSplitterRegistryKey = Nothing
-        Me.ContainerSuchenBaum.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.NoSave
+        Me.ContainerSuchenBaum.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.ContainerSuchenBaum.TabIndex = 0
         '
         'strSuchbegriff
@@ -252,7 +252,7 @@ Partial Class frmHaupt
         Me.EvrovanSplitContainer3.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer3.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer3.EvrovanSCSplitterRegistryKey = Nothing
-        Me.EvrovanSplitContainer3.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.NoSave
+        Me.EvrovanSplitContainer3.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.EvrovanSplitContainer3.TabIndex = 0
         '
         'SumMinutenGesamt
@@ -263,7 +263,7 @@ Partial Class frmHaupt
         Me.SumMinutenGesamt.EvrovanDataBoundProzentBox = False
         Me.SumMinutenGesamt.EvrovanFormatEnabled = False
         Me.SumMinutenGesamt.EvrovanFormatString = "#,##0.00"
-        Me.SumMinutenGesamt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standard
+        Me.SumMinutenGesamt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.SumMinutenGesamt.EvrovanOnFocusCursorOnTextEnd = False
         Me.SumMinutenGesamt.EvrovanOnFocusTextSelected = False
         Me.SumMinutenGesamt.EvrovanProzentAusgabeAktivieren = False
@@ -280,7 +280,7 @@ Partial Class frmHaupt
         Me.SumMinutenGewählt.EvrovanDataBoundProzentBox = False
         Me.SumMinutenGewählt.EvrovanFormatEnabled = False
         Me.SumMinutenGewählt.EvrovanFormatString = "#,##0.00"
-        Me.SumMinutenGewählt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standard
+        Me.SumMinutenGewählt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.SumMinutenGewählt.EvrovanOnFocusCursorOnTextEnd = False
         Me.SumMinutenGewählt.EvrovanOnFocusTextSelected = False
         Me.SumMinutenGewählt.EvrovanProzentAusgabeAktivieren = False
@@ -297,7 +297,7 @@ Partial Class frmHaupt
         Me.txtBauelement.EvrovanDataBoundProzentBox = False
         Me.txtBauelement.EvrovanFormatEnabled = False
         Me.txtBauelement.EvrovanFormatString = "#,##0.00"
-        Me.txtBauelement.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Text
+        Me.txtBauelement.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBauelement.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBauelement.EvrovanOnFocusTextSelected = False
         Me.txtBauelement.EvrovanProzentAusgabeAktivieren = False
@@ -314,7 +314,7 @@ Partial Class frmHaupt
         Me.txtBaugruppe.EvrovanDataBoundProzentBox = False
         Me.txtBaugruppe.EvrovanFormatEnabled = False
         Me.txtBaugruppe.EvrovanFormatString = "#,##0.00"
-        Me.txtBaugruppe.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Text
+        Me.txtBaugruppe.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBaugruppe.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBaugruppe.EvrovanOnFocusTextSelected = False
         Me.txtBaugruppe.EvrovanProzentAusgabeAktivieren = False
@@ -331,7 +331,7 @@ Partial Class frmHaupt
         Me.txtKapitel.EvrovanDataBoundProzentBox = False
         Me.txtKapitel.EvrovanFormatEnabled = False
         Me.txtKapitel.EvrovanFormatString = "#,##0.00"
-        Me.txtKapitel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Text
+        Me.txtKapitel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtKapitel.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtKapitel.EvrovanOnFocusTextSelected = False
         Me.txtKapitel.EvrovanProzentAusgabeAktivieren = False
@@ -412,7 +412,7 @@ Partial Class frmHaupt
         Me.lvwLeistungen.EvrovanDGVColsNotInvisible = Nothing
         Me.lvwLeistungen.EvrovanDGVEditColumns = Nothing
         Me.lvwLeistungen.EvrovanDGVRegistryKey = "RALDERELLeistungAnzeige"
-        Me.lvwLeistungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Medium
+        Me.lvwLeistungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.lvwLeistungen.EvrovanDGVShowColumnsMenue = False
         Me.lvwLeistungen.evrovanFormatSortColumn = Nothing
         Me.lvwLeistungen.evrovanSortColumn = Nothing

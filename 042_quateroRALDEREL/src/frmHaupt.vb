@@ -45,7 +45,7 @@ Public Class frmHaupt
 
     End Sub
     Private Sub frmHaupt_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Forms.UtilForm.SaveWindow(CType(Me, Form), Forms.UtilFormWindowSaveOption.Medium)
+        Forms.UtilForm.SaveWindow(CType(Me, Form), Forms.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize)
         Reg.SetRootKey(Reg.RegKey.Splitter, CStr(Me.EvrovanSplitContainer2.SplitterDistance))
     End Sub
     Private objDaten As New clsRALDERELDatenzugriff
@@ -79,13 +79,13 @@ Public Class frmHaupt
 
             End Try
 
-            Me.lvwLeistungen.SetColumnFormat("Grundlohnminuten", Quatero.Controls.EvrovanDataGridViewColumnFormat.Zahl_2)
+            Me.lvwLeistungen.SetColumnFormat("Grundlohnminuten", Quatero.Controls.EvrovanDataGridViewColumnFormat.Betrag)
             Me.lvwLeistungen.Columns("Grundlohnminuten").ValueType = GetType(Double)
-            Me.lvwLeistungen.SetColumnFormat("Lohnminuten", Quatero.Controls.EvrovanDataGridViewColumnFormat.Zahl_2)
+            Me.lvwLeistungen.SetColumnFormat("Lohnminuten", Quatero.Controls.EvrovanDataGridViewColumnFormat.Betrag)
             Me.lvwLeistungen.Columns("Lohnminuten").ValueType = GetType(Double)
-            Me.lvwLeistungen.SetColumnFormat("FaktorGrundlohnminuten", Quatero.Controls.EvrovanDataGridViewColumnFormat.Zahl_2)
+            Me.lvwLeistungen.SetColumnFormat("FaktorGrundlohnminuten", Quatero.Controls.EvrovanDataGridViewColumnFormat.Betrag)
             Me.lvwLeistungen.Columns("FaktorGrundlohnminuten").ValueType = GetType(Double)
-            Me.lvwLeistungen.SetColumnFormat("LohnminutenErgebnis", Quatero.Controls.EvrovanDataGridViewColumnFormat.Zahl_2)
+            Me.lvwLeistungen.SetColumnFormat("LohnminutenErgebnis", Quatero.Controls.EvrovanDataGridViewColumnFormat.Betrag)
             Me.lvwLeistungen.Columns("LohnminutenErgebnis").ValueType = GetType(Double)
 
             With CType(Me.lvwLeistungen.Columns("Zyklus"), DataGridViewComboBoxColumn)

@@ -40,7 +40,7 @@ Partial Class frmImportWizzardP0
         Me.EvrovanTextBox1.EvrovanDataBoundProzentBox = False
         Me.EvrovanTextBox1.EvrovanFormatEnabled = False
         Me.EvrovanTextBox1.EvrovanFormatString = "#,##0.00"
-        Me.EvrovanTextBox1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.evrovanFormatNum2Stellen
+        Me.EvrovanTextBox1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.EvrovanTextBox1.EvrovanOnFocusCursorOnTextEnd = False
         Me.EvrovanTextBox1.EvrovanProzentAusgabeAktivieren = False
         Me.EvrovanTextBox1.EvrovanProzentText = "0,00000"

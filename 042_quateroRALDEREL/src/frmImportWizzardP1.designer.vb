@@ -75,7 +75,7 @@ Partial Class frmImportWizzardP1
         Me.strKapitelBezeichnung.EvrovanDataBoundProzentBox = False
         Me.strKapitelBezeichnung.EvrovanFormatEnabled = False
         Me.strKapitelBezeichnung.EvrovanFormatString = "#,##0.00"
-        Me.strKapitelBezeichnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.strKapitelBezeichnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.strKapitelBezeichnung.EvrovanOnFocusCursorOnTextEnd = False
         Me.strKapitelBezeichnung.EvrovanProzentAusgabeAktivieren = False
         Me.strKapitelBezeichnung.EvrovanProzentText = "0,00000"
@@ -121,7 +121,7 @@ Partial Class frmImportWizzardP1
         Me.SheetNameGewählt.EvrovanDataBoundProzentBox = False
         Me.SheetNameGewählt.EvrovanFormatEnabled = False
         Me.SheetNameGewählt.EvrovanFormatString = "#,##0.00"
-        Me.SheetNameGewählt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.SheetNameGewählt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.SheetNameGewählt.EvrovanOnFocusCursorOnTextEnd = False
         Me.SheetNameGewählt.EvrovanProzentAusgabeAktivieren = False
         Me.SheetNameGewählt.EvrovanProzentText = "0,00000"
@@ -133,7 +133,7 @@ Partial Class frmImportWizzardP1
         Me.cmdGetSheet.Location = New System.Drawing.Point(557, 60)
         Me.cmdGetSheet.Name = "cmdGetSheet"
         Me.cmdGetSheet.Size = New System.Drawing.Size(26, 24)
-        Me.cmdGetSheet.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.cmdGetSheet.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdGetSheet.EvrovanClickOnEnter = False
         Me.cmdGetSheet.EvrovanImageKey = "Excel"
         Me.cmdGetSheet.TabIndex = 10
@@ -147,7 +147,7 @@ Partial Class frmImportWizzardP1
         Me.cmdUnterteilungen.Location = New System.Drawing.Point(557, 86)
         Me.cmdUnterteilungen.Name = "cmdUnterteilungen"
         Me.cmdUnterteilungen.Size = New System.Drawing.Size(26, 24)
-        Me.cmdUnterteilungen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.cmdUnterteilungen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdUnterteilungen.EvrovanClickOnEnter = False
         Me.cmdUnterteilungen.EvrovanImageKey = "Excel"
         Me.cmdUnterteilungen.TabIndex = 13
@@ -178,7 +178,7 @@ Partial Class frmImportWizzardP1
         Me.Unterteilungen.EvrovanDataBoundProzentBox = False
         Me.Unterteilungen.EvrovanFormatEnabled = False
         Me.Unterteilungen.EvrovanFormatString = "#,##0.00"
-        Me.Unterteilungen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.Unterteilungen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Unterteilungen.EvrovanOnFocusCursorOnTextEnd = False
         Me.Unterteilungen.EvrovanProzentAusgabeAktivieren = False
         Me.Unterteilungen.EvrovanProzentText = "0,00000"

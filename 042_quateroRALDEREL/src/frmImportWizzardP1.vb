@@ -52,10 +52,10 @@ Public Class frmImportWizzardP1
         If objColUnterteilungen.Count > 0 Then
             Dim Zeile As Integer
             Dim StartZeile As Integer
-            Dim objKapitel As New clsRALDERELKapitel
-            Dim objBaugruppe As clsRALDERELBaugruppe = Nothing
-            Dim objBauElement As clsRALDERELBauelement = Nothing
-            Dim objBauelementUnterteilung As clsRALDERELBauelementUnterteilung = Nothing
+            Dim objKapitel As New ImportInterface.clsRALDERELKapitel
+            Dim objBaugruppe As ImportInterface.clsRALDERELBaugruppe = Nothing
+            Dim objBauElement As ImportInterface.clsRALDERELBauelement = Nothing
+            Dim objBauelementUnterteilung As ImportInterface.clsRALDERELBauelementUnterteilung = Nothing
 
             With objKapitel
                 .Bezeichnung = strKapitelBezeichnung.Text

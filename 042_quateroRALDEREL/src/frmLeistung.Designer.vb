@@ -106,7 +106,7 @@ Partial Class frmLeistung
         Me.cmdNeueNummer.Location = New System.Drawing.Point(278, 23)
         Me.cmdNeueNummer.Name = "cmdNeueNummer"
         Me.cmdNeueNummer.Size = New System.Drawing.Size(26, 24)
-        Me.cmdNeueNummer.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.cmdNeueNummer.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdNeueNummer.EvrovanClickOnEnter = False
         Me.cmdNeueNummer.EvrovanImageKey = "Stempel"
         Me.cmdNeueNummer.TabIndex = 14
@@ -119,7 +119,7 @@ Partial Class frmLeistung
         Me.btnOK.Location = New System.Drawing.Point(307, 219)
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(105, 32)
-        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOK.EvrovanClickOnEnter = False
         Me.btnOK.EvrovanImageKey = "OK"
         Me.btnOK.TabIndex = 13
@@ -134,7 +134,7 @@ Partial Class frmLeistung
         Me.btnAbbruch.Location = New System.Drawing.Point(418, 219)
         Me.btnAbbruch.Name = "btnAbbruch"
         Me.btnAbbruch.Size = New System.Drawing.Size(105, 32)
-        Me.btnAbbruch.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnAbbruch.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAbbruch.EvrovanClickOnEnter = False
         Me.btnAbbruch.EvrovanImageKey = Nothing
         Me.btnAbbruch.TabIndex = 12
@@ -217,7 +217,7 @@ Partial Class frmLeistung
         Me.txtLohnminuten.EvrovanDataBoundProzentBox = False
         Me.txtLohnminuten.EvrovanFormatEnabled = False
         Me.txtLohnminuten.EvrovanFormatString = "#,##0.00"
-        Me.txtLohnminuten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtLohnminuten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtLohnminuten.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtLohnminuten.EvrovanProzentAusgabeAktivieren = False
         Me.txtLohnminuten.EvrovanProzentText = "0,00000"
@@ -232,7 +232,7 @@ Partial Class frmLeistung
         Me.txtBeschr.EvrovanDataBoundProzentBox = False
         Me.txtBeschr.EvrovanFormatEnabled = False
         Me.txtBeschr.EvrovanFormatString = "#,##0.00"
-        Me.txtBeschr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtBeschr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBeschr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBeschr.EvrovanProzentAusgabeAktivieren = False
         Me.txtBeschr.EvrovanProzentText = "0,00000"
@@ -246,7 +246,7 @@ Partial Class frmLeistung
         Me.txtNr.EvrovanDataBoundProzentBox = False
         Me.txtNr.EvrovanFormatEnabled = False
         Me.txtNr.EvrovanFormatString = "#,##0.00"
-        Me.txtNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtNr.EvrovanProzentAusgabeAktivieren = False
         Me.txtNr.EvrovanProzentText = "0,00000"

@@ -87,7 +87,7 @@ Partial Class frmNeu
         Me.Lohnminuten.EvrovanDataBoundProzentBox = False
         Me.Lohnminuten.EvrovanFormatEnabled = False
         Me.Lohnminuten.EvrovanFormatString = "#,##0.00"
-        Me.Lohnminuten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.SuppressFormat
+        Me.Lohnminuten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.Lohnminuten.EvrovanOnFocusCursorOnTextEnd = False
         Me.Lohnminuten.EvrovanProzentAusgabeAktivieren = False
         Me.Lohnminuten.EvrovanProzentText = "0,00000"
@@ -138,7 +138,7 @@ Partial Class frmNeu
         Me.cmdNeueLeistungID.Location = New System.Drawing.Point(143, 17)
         Me.cmdNeueLeistungID.Name = "cmdNeueLeistungID"
         Me.cmdNeueLeistungID.Size = New System.Drawing.Size(26, 24)
-        Me.cmdNeueLeistungID.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.cmdNeueLeistungID.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdNeueLeistungID.EvrovanClickOnEnter = False
         Me.cmdNeueLeistungID.EvrovanImageKey = "Stempel"
         Me.cmdNeueLeistungID.TabIndex = 25
@@ -152,7 +152,7 @@ Partial Class frmNeu
         Me.LeistungName.EvrovanDataBoundProzentBox = False
         Me.LeistungName.EvrovanFormatEnabled = False
         Me.LeistungName.EvrovanFormatString = "#,##0.00"
-        Me.LeistungName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.SuppressFormat
+        Me.LeistungName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.LeistungName.EvrovanOnFocusCursorOnTextEnd = False
         Me.LeistungName.EvrovanProzentAusgabeAktivieren = False
         Me.LeistungName.EvrovanProzentText = "0,00000"
@@ -166,7 +166,7 @@ Partial Class frmNeu
         Me.LeistungID.EvrovanDataBoundProzentBox = False
         Me.LeistungID.EvrovanFormatEnabled = False
         Me.LeistungID.EvrovanFormatString = "#,##0.00"
-        Me.LeistungID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.SuppressFormat
+        Me.LeistungID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.LeistungID.EvrovanOnFocusCursorOnTextEnd = False
         Me.LeistungID.EvrovanProzentAusgabeAktivieren = False
         Me.LeistungID.EvrovanProzentText = "0,00000"
@@ -191,7 +191,7 @@ Partial Class frmNeu
         Me.BauelementName.EvrovanDataBoundProzentBox = False
         Me.BauelementName.EvrovanFormatEnabled = False
         Me.BauelementName.EvrovanFormatString = "#,##0.00"
-        Me.BauelementName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.SuppressFormat
+        Me.BauelementName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.BauelementName.EvrovanOnFocusCursorOnTextEnd = False
         Me.BauelementName.EvrovanProzentAusgabeAktivieren = False
         Me.BauelementName.EvrovanProzentText = "0,00000"
@@ -216,7 +216,7 @@ Partial Class frmNeu
         Me.BauelementID.EvrovanDataBoundProzentBox = False
         Me.BauelementID.EvrovanFormatEnabled = False
         Me.BauelementID.EvrovanFormatString = "#,##0.00"
-        Me.BauelementID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.SuppressFormat
+        Me.BauelementID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.BauelementID.EvrovanOnFocusCursorOnTextEnd = False
         Me.BauelementID.EvrovanProzentAusgabeAktivieren = False
         Me.BauelementID.EvrovanProzentText = "0,00000"
@@ -230,7 +230,7 @@ Partial Class frmNeu
         Me.BaugruppeName.EvrovanDataBoundProzentBox = False
         Me.BaugruppeName.EvrovanFormatEnabled = False
         Me.BaugruppeName.EvrovanFormatString = "#,##0.00"
-        Me.BaugruppeName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.SuppressFormat
+        Me.BaugruppeName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.BaugruppeName.EvrovanOnFocusCursorOnTextEnd = False
         Me.BaugruppeName.EvrovanProzentAusgabeAktivieren = False
         Me.BaugruppeName.EvrovanProzentText = "0,00000"
@@ -255,7 +255,7 @@ Partial Class frmNeu
         Me.BaugruppeID.EvrovanDataBoundProzentBox = False
         Me.BaugruppeID.EvrovanFormatEnabled = False
         Me.BaugruppeID.EvrovanFormatString = "#,##0.00"
-        Me.BaugruppeID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.SuppressFormat
+        Me.BaugruppeID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.BaugruppeID.EvrovanOnFocusCursorOnTextEnd = False
         Me.BaugruppeID.EvrovanProzentAusgabeAktivieren = False
         Me.BaugruppeID.EvrovanProzentText = "0,00000"
@@ -269,7 +269,7 @@ Partial Class frmNeu
         Me.KapitelName.EvrovanDataBoundProzentBox = False
         Me.KapitelName.EvrovanFormatEnabled = False
         Me.KapitelName.EvrovanFormatString = "#,##0.00"
-        Me.KapitelName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.SuppressFormat
+        Me.KapitelName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.KapitelName.EvrovanOnFocusCursorOnTextEnd = False
         Me.KapitelName.EvrovanProzentAusgabeAktivieren = False
         Me.KapitelName.EvrovanProzentText = "0,00000"
@@ -281,7 +281,7 @@ Partial Class frmNeu
         Me.cmdNeueID.Location = New System.Drawing.Point(114, 10)
         Me.cmdNeueID.Name = "cmdNeueID"
         Me.cmdNeueID.Size = New System.Drawing.Size(26, 24)
-        Me.cmdNeueID.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.cmdNeueID.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdNeueID.EvrovanClickOnEnter = False
         Me.cmdNeueID.EvrovanImageKey = "Stempel"
         Me.cmdNeueID.TabIndex = 32
@@ -294,7 +294,7 @@ Partial Class frmNeu
         Me.btnOK.Location = New System.Drawing.Point(231, 241)
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(105, 32)
-        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnOK.EvrovanClickOnEnter = False
         Me.btnOK.EvrovanImageKey = "OK"
         Me.btnOK.TabIndex = 31
@@ -309,7 +309,7 @@ Partial Class frmNeu
         Me.btnAbbruch.Location = New System.Drawing.Point(342, 241)
         Me.btnAbbruch.Name = "btnAbbruch"
         Me.btnAbbruch.Size = New System.Drawing.Size(105, 32)
-        Me.btnAbbruch.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+        Me.btnAbbruch.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnAbbruch.EvrovanClickOnEnter = False
         Me.btnAbbruch.EvrovanImageKey = Nothing
         Me.btnAbbruch.TabIndex = 30
@@ -336,7 +336,7 @@ Partial Class frmNeu
         Me.KapitelID.EvrovanDataBoundProzentBox = False
         Me.KapitelID.EvrovanFormatEnabled = False
         Me.KapitelID.EvrovanFormatString = "#,##0.00"
-        Me.KapitelID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.SuppressFormat
+        Me.KapitelID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.KapitelID.EvrovanOnFocusCursorOnTextEnd = False
         Me.KapitelID.EvrovanProzentAusgabeAktivieren = False
         Me.KapitelID.EvrovanProzentText = "0,00000"

@@ -115,7 +115,7 @@ Partial Class frmQualifikationen
         Me.EvrovanDataGridView1.EvrovanDGVColsNotInvisible = Nothing
         Me.EvrovanDataGridView1.EvrovanDGVEditColumns = Nothing
         Me.EvrovanDataGridView1.EvrovanDGVRegistryKey = ""
-        Me.EvrovanDataGridView1.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.AllFormToRegistry
+        Me.EvrovanDataGridView1.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.EvrovanDataGridView1.TabIndex = 3
         '
         'cmdOK

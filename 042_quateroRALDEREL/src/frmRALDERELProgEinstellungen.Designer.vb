@@ -55,7 +55,7 @@ Partial Class frmRALDERELProgEinstellungen
         Me.cmdOK.Location = New System.Drawing.Point(153, 15)
         Me.cmdOK.Name = "cmdOK"
         Me.cmdOK.Size = New System.Drawing.Size(105, 32)
-        Me.cmdOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+        Me.cmdOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.cmdOK.EvrovanClickOnEnter = False
         Me.cmdOK.EvrovanImageKey = "OK"
         Me.cmdOK.TabIndex = 17
@@ -142,7 +142,7 @@ Partial Class frmRALDERELProgEinstellungen
         Me.ExportVariantenDGV.EvrovanDGVColsNotInvisible = Nothing
         Me.ExportVariantenDGV.EvrovanDGVEditColumns = Nothing
         Me.ExportVariantenDGV.EvrovanDGVRegistryKey = ""
-        Me.ExportVariantenDGV.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.alles
+        Me.ExportVariantenDGV.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.ExportVariantenDGV.EvrovanDGVShowColumnsMenue = False
         Me.ExportVariantenDGV.EvrovanDGVStyle = True
         Me.ExportVariantenDGV.evrovanFormatSortColumn = "000"

@@ -38,7 +38,7 @@ Partial Class frmWizzard
         Me.cmdWeiter.Location = New System.Drawing.Point(432, 10)
         Me.cmdWeiter.Name = "cmdWeiter"
         Me.cmdWeiter.Size = New System.Drawing.Size(105, 32)
-        Me.cmdWeiter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Medium
+        Me.cmdWeiter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmdWeiter.EvrovanClickOnEnter = False
         Me.cmdWeiter.EvrovanImageKey = Nothing
         Me.cmdWeiter.TabIndex = 1
@@ -63,7 +63,7 @@ Partial Class frmWizzard
         Me.cmdZurück.Location = New System.Drawing.Point(10, 10)
         Me.cmdZurück.Name = "cmdZurück"
         Me.cmdZurück.Size = New System.Drawing.Size(105, 32)
-        Me.cmdZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Medium
+        Me.cmdZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmdZurück.EvrovanClickOnEnter = False
         Me.cmdZurück.EvrovanImageKey = Nothing
         Me.cmdZurück.TabIndex = 0

@@ -78,7 +78,7 @@ Partial Class frmWizzardP1
         Me.SheetNameGewählt.EvrovanDataBoundProzentBox = False
         Me.SheetNameGewählt.EvrovanFormatEnabled = False
         Me.SheetNameGewählt.EvrovanFormatString = "#,##0.00"
-        Me.SheetNameGewählt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.SheetNameGewählt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.SheetNameGewählt.EvrovanOnFocusCursorOnTextEnd = False
         Me.SheetNameGewählt.EvrovanProzentAusgabeAktivieren = False
         Me.SheetNameGewählt.EvrovanProzentText = "0,00000"
@@ -90,7 +90,7 @@ Partial Class frmWizzardP1
         Me.cmdGetSheet.Location = New System.Drawing.Point(393, 88)
         Me.cmdGetSheet.Name = "cmdGetSheet"
         Me.cmdGetSheet.Size = New System.Drawing.Size(26, 24)
-        Me.cmdGetSheet.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Itemheight
+        Me.cmdGetSheet.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdGetSheet.EvrovanClickOnEnter = False
         Me.cmdGetSheet.EvrovanImageKey = "Excel"
         Me.cmdGetSheet.TabIndex = 10

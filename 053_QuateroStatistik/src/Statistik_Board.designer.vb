@@ -139,7 +139,7 @@ Partial Class Statistik_Board
         Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = "DashBoardSplitter01"
-        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveOnDispose
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.EvrovanSplitContainer1.EvrovanSplitterLineEnabled = True
         Me.EvrovanSplitContainer1.TabIndex = 40
         '
@@ -166,7 +166,7 @@ Partial Class Statistik_Board
         Me.EvrovanSplitContainer2.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer2.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer2.EvrovanSCSplitterRegistryKey = "DashBoardSplitter02"
-        Me.EvrovanSplitContainer2.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveOnDispose
+        Me.EvrovanSplitContainer2.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.EvrovanSplitContainer2.EvrovanSplitterLineEnabled = True
         Me.EvrovanSplitContainer2.TabIndex = 0
         '
@@ -329,7 +329,7 @@ Partial Class Statistik_Board
         Me.EvrovanSplitContainer3.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer3.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer3.EvrovanSCSplitterRegistryKey = "DashBoardSplitter03"
-        Me.EvrovanSplitContainer3.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveOnDispose
+        Me.EvrovanSplitContainer3.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.EvrovanSplitContainer3.EvrovanSplitterLineEnabled = True
         Me.EvrovanSplitContainer3.TabIndex = 0
         '
@@ -630,7 +630,7 @@ Partial Class Statistik_Board
         Me.EvrovanSplitContainer4.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer4.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer4.EvrovanSCSplitterRegistryKey = "DashBoardSplitter04"
-        Me.EvrovanSplitContainer4.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveOnDispose
+        Me.EvrovanSplitContainer4.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.EvrovanSplitContainer4.EvrovanSplitterLineEnabled = True
         Me.EvrovanSplitContainer4.TabIndex = 0
         '
@@ -793,7 +793,7 @@ Partial Class Statistik_Board
         Me.EvrovanSplitContainer5.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer5.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer5.EvrovanSCSplitterRegistryKey = "DashBoardSplitter05"
-        Me.EvrovanSplitContainer5.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveOnDispose
+        Me.EvrovanSplitContainer5.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.EvrovanSplitContainer5.EvrovanSplitterLineEnabled = True
         Me.EvrovanSplitContainer5.TabIndex = 0
         '
@@ -1081,7 +1081,7 @@ Partial Class Statistik_Board
         Me.Drucken.Location = New System.Drawing.Point(659, 659)
         Me.Drucken.Name = "Drucken"
         Me.Drucken.Size = New System.Drawing.Size(105, 32)
-        Me.Drucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.OwnSize
+        Me.Drucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.Drucken.EvrovanClickOnEnter = False
         Me.Drucken.EvrovanImageKey = "Drucken"
         Me.Drucken.TabIndex = 47
@@ -1109,7 +1109,7 @@ Partial Class Statistik_Board
         Me.Vorschau.Location = New System.Drawing.Point(772, 659)
         Me.Vorschau.Name = "Vorschau"
         Me.Vorschau.Size = New System.Drawing.Size(105, 32)
-        Me.Vorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.OwnSize
+        Me.Vorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.Vorschau.EvrovanClickOnEnter = False
         Me.Vorschau.EvrovanImageKey = "Vorschau"
         Me.Vorschau.TabIndex = 45
@@ -1146,7 +1146,7 @@ Partial Class Statistik_Board
         Me.Start.Location = New System.Drawing.Point(477, 659)
         Me.Start.Name = "Start"
         Me.Start.Size = New System.Drawing.Size(105, 32)
-        Me.Start.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.OwnSize
+        Me.Start.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.Start.EvrovanClickOnEnter = False
         Me.Start.EvrovanImageKey = Nothing
         Me.Start.TabIndex = 44
@@ -1162,7 +1162,7 @@ Partial Class Statistik_Board
         Me.Einstellungen.Location = New System.Drawing.Point(164, 659)
         Me.Einstellungen.Name = "Einstellungen"
         Me.Einstellungen.Size = New System.Drawing.Size(105, 32)
-        Me.Einstellungen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.OwnSize
+        Me.Einstellungen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.Einstellungen.EvrovanClickOnEnter = False
         Me.Einstellungen.EvrovanImageKey = "Einstellungen"
         Me.Einstellungen.TabIndex = 41
@@ -1190,7 +1190,7 @@ Partial Class Statistik_Board
         Me.Excel.Location = New System.Drawing.Point(900, 659)
         Me.Excel.Name = "Excel"
         Me.Excel.Size = New System.Drawing.Size(105, 32)
-        Me.Excel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.OwnSize
+        Me.Excel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.Excel.EvrovanClickOnEnter = False
         Me.Excel.EvrovanImageKey = "Excel"
         Me.Excel.TabIndex = 46
@@ -1213,7 +1213,7 @@ Partial Class Statistik_Board
         Me.Name = "Statistik_Board"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.None
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.Text = "Statistik Dashboard"
         Me.EvrovanSplitContainer1.Panel1.ResumeLayout(False)
         Me.EvrovanSplitContainer1.Panel2.ResumeLayout(False)

@@ -245,7 +245,7 @@ Public Class Statistik_Board
     ''' reloaded afterwards.
     ''' </summary>
     Private Sub Einstellungen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Einstellungen.Click
-        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Auswertung, "Dashboard", True, Nothing, VorgabeBaumConfigFile.Standard)
+        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Chefknopf, "Dashboard", True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
         drpAuswertungenSetzen()
     End Sub
 
@@ -447,7 +447,7 @@ Public Class Statistik_Board
                             ExcelInsert.Export(grdAuswertung06.DataSource, True)
                             ExcelInsert.Show()
                         End If
-                        Forms.EvrovanMsgBox.Show("Die Auswertungen wurden unter " & folderDlg.SelectedPath & " gespeichert.", EvrovanMsgBoxStyle.OKOnly)
+                        Quatero.Basis.Forms.EvrovanMsgBox.Show("Die Auswertungen wurden unter " & folderDlg.SelectedPath & " gespeichert.", EvrovanMsgBoxStyle.ButtonOKOnly)
                     End If
                 End If
 
