@@ -4127,3 +4127,601 @@ BEGIN
     FROM Chef_Desk_Detail WHERE ProgID = @ProgID AND AuswertungNr = @AuswertungNr ORDER BY LfdNr
 END
 GO
+
+
+-- Tables of 051_QuateroProjektRegieauftragBasis and 054_QuateroRegieauftragDatenzugriff (small orders,
+
+-- "Kleinteil" = Regieauftrag): columns from their TableAdapters; created unless another part did so.
+
+-- Artikel_Rohstoffe_DELNotiz (typed DataSet tblArtikel_Rohstoffe_DELNotiz in 051_QuateroProjektRegieauftragBasis)
+IF OBJECT_ID('Artikel_Rohstoffe_DELNotiz') IS NULL
+CREATE TABLE [dbo].[Artikel_Rohstoffe_DELNotiz] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [InterneID] INT NULL,
+    [Merker] NVARCHAR(MAX) NULL,
+    [DEL_Notiz] FLOAT NULL,
+    CONSTRAINT [PK_Artikel_Rohstoffe_DELNotiz] PRIMARY KEY ([ID])
+);
+GO
+
+-- TMPAuftragSucheErgebnis (typed DataSet tblTMPAuftragSucheErgebnis in 051_QuateroProjektRegieauftragBasis)
+IF OBJECT_ID('TMPAuftragSucheErgebnis') IS NULL
+CREATE TABLE [dbo].[TMPAuftragSucheErgebnis] (
+    [ProgID] VARCHAR(20) NOT NULL,
+    [Herkunft] VARCHAR(255) NOT NULL,
+    [AuftragNr] VARCHAR(255) NOT NULL,
+    [Datum] DATETIME NULL,
+    [AuftragStatus] INT NULL,
+    [StatusText] VARCHAR(MAX) NULL,
+    [Bezeichnung] VARCHAR(MAX) NULL,
+    [SuchnameAdr1] VARCHAR(MAX) NULL,
+    [SuchnameAdr2] VARCHAR(MAX) NULL,
+    [SuchnameAdr3] VARCHAR(MAX) NULL,
+    [SuchnameAdr4] VARCHAR(MAX) NULL,
+    [AngebotNr] VARCHAR(MAX) NULL,
+    [RechnungNr] VARCHAR(MAX) NULL,
+    [ABRechnungNr] VARCHAR(MAX) NULL,
+    [Sachbearbeiter] VARCHAR(MAX) NULL,
+    [Bauleiter] VARCHAR(MAX) NULL,
+    [Verkäufer] VARCHAR(MAX) NULL,
+    [DruckDatumAngebot] DATETIME NULL,
+    [DruckDatumAuftrag] DATETIME NULL,
+    [DruckDatumRechnung] DATETIME NULL,
+    [DruckDatumABRechnung] DATETIME NULL,
+    [Adresse1Felder] INT NULL,
+    [Adresse2Felder] INT NULL,
+    [Adresse3Felder] INT NULL,
+    [Adresse4Felder] INT NULL,
+    [AuftragFelder] INT NULL,
+    [DatumFelder] INT NULL,
+    [BearbeitungsStatus] SMALLINT NULL,
+    [SuchbegriffeGefunden] INT NOT NULL,
+    CONSTRAINT [PK_TMPAuftragSucheErgebnis] PRIMARY KEY ([ProgID], [Herkunft], [AuftragNr])
+);
+GO
+
+-- ZuschlagGruppen (typed DataSet tblZuschlagGruppen in 051_QuateroProjektRegieauftragBasis)
+IF OBJECT_ID('ZuschlagGruppen') IS NULL
+CREATE TABLE [dbo].[ZuschlagGruppen] (
+    [Nummer] VARCHAR(255) NOT NULL,
+    [Bezeichnung] VARCHAR(MAX) NULL,
+    [Zuschlag] FLOAT NULL,
+    [KleinZuschlag] FLOAT NULL,
+    [DM/Min] FLOAT NULL,
+    CONSTRAINT [PK_ZuschlagGruppen] PRIMARY KEY ([Nummer])
+);
+GO
+
+-- Konto (typed DataSet tblKonto): the ledger accounts
+IF OBJECT_ID('Konto') IS NULL
+CREATE TABLE [dbo].[Konto] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [Konto] NVARCHAR(12) NULL,
+    [Bezeichnung] NVARCHAR(100) NULL,
+    CONSTRAINT [PK_Konto] PRIMARY KEY ([ID])
+);
+GO
+
+-- KT_ABA_Online_Stunden (typed DataSet KT_ABA_Online_Stunden in 054_QuateroRegieauftragDatenzugriff)
+IF OBJECT_ID('KT_ABA_Online_Stunden') IS NULL
+CREATE TABLE [dbo].[KT_ABA_Online_Stunden] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [KopfNummer] NVARCHAR(10) NULL,
+    [LfdNr] INT NULL,
+    [Von] DATETIME NULL,
+    [Bis] DATETIME NULL,
+    [Dauer] FLOAT NULL,
+    [Monteur] INT NULL,
+    [Kostenstelle] NVARCHAR(MAX) NULL,
+    [Pause] FLOAT NULL,
+    [Bemerkung] NVARCHAR(MAX) NULL,
+    [LfdNr_Termin] NVARCHAR(MAX) NULL,
+    [Verrechnet] BIT NOT NULL,
+    [Typ] INT NULL,
+    CONSTRAINT [PK_KT_ABA_Online_Stunden] PRIMARY KEY ([ID])
+);
+GO
+
+-- KT_ABA_Kopf_Temp (typed DataSet tblKT_ABA_Kopf_Temp in 054_QuateroRegieauftragDatenzugriff)
+IF OBJECT_ID('KT_ABA_Kopf_Temp') IS NULL
+CREATE TABLE [dbo].[KT_ABA_Kopf_Temp] (
+    [ProgID] NVARCHAR(255) NOT NULL,
+    [Vorgang] NVARCHAR(255) NOT NULL,
+    [GeräteNummer] INT NOT NULL,
+    [Bezeichnung] NVARCHAR(MAX) NULL,
+    [Zeit] VARCHAR(MAX) NULL,
+    [Arbeit_Straße] NVARCHAR(MAX) NULL,
+    [Arbeit_Ort] NVARCHAR(MAX) NULL,
+    [Arbeit_Telefon] NVARCHAR(MAX) NULL,
+    [Arbeit_Handy] NVARCHAR(MAX) NULL,
+    [AusstattungsNummer] INT NULL,
+    [AngestelltenNr] INT NULL,
+    [Monteur] NVARCHAR(MAX) NULL,
+    [Termin] DATETIME NULL,
+    [ArbeitsauftragBemerkung] TEXT NULL,
+    [Suchname] NVARCHAR(MAX) NULL,
+    [ABA_Status] NVARCHAR(MAX) NULL,
+    [Arbeit_Name] NVARCHAR(MAX) NULL,
+    [ZurVerrechnungFreigegeben] BIT NOT NULL,
+    [Abgleichen] BIT NOT NULL,
+    [AuftragGUID] NVARCHAR(MAX) NULL,
+    CONSTRAINT [PK_KT_ABA_Kopf_Temp] PRIMARY KEY ([ProgID], [Vorgang], [GeräteNummer])
+);
+GO
+
+-- KT_ABA_Termin (typed DataSet tblKT_ABA_Termin in 054_QuateroRegieauftragDatenzugriff)
+IF OBJECT_ID('KT_ABA_Termin') IS NULL
+CREATE TABLE [dbo].[KT_ABA_Termin] (
+    [Nummer] VARCHAR(10) NOT NULL,
+    [LfdNr] VARCHAR(255) NOT NULL,
+    [Monteur] VARCHAR(MAX) NULL,
+    [Termin] VARCHAR(MAX) NULL,
+    [Zeit] VARCHAR(MAX) NULL,
+    [ArbeitsauftragBemerkung] NTEXT NULL,
+    [Erteilt_Am] DATETIME NULL,
+    [Erteilt_Durch] NVARCHAR(MAX) NULL,
+    [Erteilt_Wie] NVARCHAR(MAX) NULL,
+    [VorherAnrufen] BIT NOT NULL,
+    [Zeitspanne] NVARCHAR(MAX) NULL,
+    [AngestelltenNr] INT NULL,
+    [Termin_Dauer] FLOAT NULL,
+    [Termin_Art] INT NULL,
+    [AuftragGUID] NVARCHAR(MAX) NULL,
+    [DurchgeführteArbeiten] TEXT NULL,
+    CONSTRAINT [PK_KT_ABA_Termin] PRIMARY KEY ([Nummer], [LfdNr])
+);
+GO
+
+-- KT_Positionen_DateiLinks (typed DataSet tblKT_Positionen_DateiLinks in 054_QuateroRegieauftragDatenzugriff)
+IF OBJECT_ID('KT_Positionen_DateiLinks') IS NULL
+CREATE TABLE [dbo].[KT_Positionen_DateiLinks] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [KopfNummer] VARCHAR(10) NOT NULL,
+    [Status] SMALLINT NOT NULL,
+    [SonstKey] VARCHAR(10) NULL,
+    [LfdNummer] INT NOT NULL,
+    [BildTyp] INT NULL,
+    [DateitypID] SMALLINT NULL,
+    [Reihenfolge] SMALLINT NULL,
+    [Dateiname] VARCHAR(255) NULL,
+    [Drucken] BIT NULL,
+    [Zähler] INT NULL,
+    CONSTRAINT [PK_KT_Positionen_DateiLinks] PRIMARY KEY ([ID])
+);
+GO
+
+-- KleinteilElemente (typed DataSet tblKleinteilElemente in 054_QuateroRegieauftragDatenzugriff)
+IF OBJECT_ID('KleinteilElemente') IS NULL
+CREATE TABLE [dbo].[KleinteilElemente] (
+    [KopfNummer] VARCHAR(10) NOT NULL,
+    [LaufendeNummer] INT NOT NULL,
+    [PositionsNummer] NVARCHAR(MAX) NULL,
+    [ISBN] VARCHAR(MAX) NULL,
+    [MatchCode] VARCHAR(MAX) NULL,
+    [HKZ] VARCHAR(MAX) NULL,
+    [Bezeichnung] TEXT NULL,
+    [BestellNummer] VARCHAR(MAX) NULL,
+    [Text1] VARCHAR(MAX) NULL,
+    [Text2] VARCHAR(MAX) NULL,
+    [Text3] VARCHAR(MAX) NULL,
+    [Langtext] TEXT NULL,
+    [Ek] FLOAT NULL,
+    [Vk1] FLOAT NULL,
+    [Vk2] FLOAT NULL,
+    [Multi] FLOAT NULL,
+    [Rabatt] FLOAT NULL,
+    [Stueck] FLOAT NULL,
+    [LohnMinuten] FLOAT NULL,
+    [Kennziffer] VARCHAR(MAX) NULL,
+    [VonPos] INT NULL,
+    [BisPos] INT NULL,
+    [Paket] VARCHAR(MAX) NULL,
+    [Kopieren] BIT NULL,
+    [Gedruckt] BIT NULL,
+    [Verarbeitet] BIT NULL,
+    [Mwst] VARCHAR(MAX) NULL,
+    [MengenEinheit] VARCHAR(MAX) NULL,
+    [ArtikelIdent] INT NULL,
+    [MultiZuschlag] FLOAT NULL,
+    [Zähler] INT NULL,
+    [Langtext_Drucken] BIT NULL,
+    [Lagernummer] INT NULL,
+    [AlternativeArtikelNr] VARCHAR(MAX) NULL,
+    [ArtikelNummer] VARCHAR(MAX) NULL,
+    [LagerGebucht] BIT NULL,
+    [ZuschlGr] VARCHAR(MAX) NULL,
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [PaketMenge] FLOAT NULL,
+    [ArtikelZuschlagUnterdrücken] BIT NULL,
+    [Mareon_LeistungsSchlüssel] VARCHAR(MAX) NULL,
+    [Kupferpreis] FLOAT NULL,
+    [Provision] BIT NULL,
+    [KennungString] NVARCHAR(MAX) NULL,
+    [Kennung] SMALLINT NULL,
+    [PaketPreis] FLOAT NULL,
+    [Para35Anteil] FLOAT NULL,
+    [Zeitmarke] ROWVERSION NOT NULL,
+    [Brutto] FLOAT NULL,
+    [TerminLfdNr] NVARCHAR(MAX) NULL,
+    CONSTRAINT [PK_KleinteilElemente] PRIMARY KEY ([KopfNummer], [LaufendeNummer])
+);
+GO
+
+-- KleinteilKopf (typed DataSet tblKleinteilKopf in 054_QuateroRegieauftragDatenzugriff)
+IF OBJECT_ID('KleinteilKopf') IS NULL
+CREATE TABLE [dbo].[KleinteilKopf] (
+    [Nummer] VARCHAR(10) NOT NULL,
+    [Bezeichnung] VARCHAR(MAX) NULL,
+    [RechnungNummer] VARCHAR(MAX) NULL,
+    [LieferscheinNummer] VARCHAR(MAX) NULL,
+    [AngebotsNummer] VARCHAR(MAX) NULL,
+    [Gruppe] TINYINT NULL,
+    [KundenNummer] INT NULL,
+    [Anrede] VARCHAR(MAX) NULL,
+    [Name1] VARCHAR(MAX) NULL,
+    [Name2] VARCHAR(MAX) NULL,
+    [Name3] VARCHAR(MAX) NULL,
+    [Strasse] VARCHAR(MAX) NULL,
+    [PLZ] VARCHAR(MAX) NULL,
+    [Ort] VARCHAR(MAX) NULL,
+    [VorNummer] VARCHAR(MAX) NULL,
+    [VorText] TEXT NULL,
+    [SchlussNummer] VARCHAR(MAX) NULL,
+    [SchlussText] TEXT NULL,
+    [ZahlNummer] VARCHAR(MAX) NULL,
+    [ZahlBedingung] TEXT NULL,
+    [ErfassungsDatum] DATETIME NULL,
+    [RechnungsDatum] DATETIME NULL,
+    [BuchungsDatum] DATETIME NULL,
+    [SachbearbeiterNummer] VARCHAR(MAX) NULL,
+    [LS_Gedruckt] BIT NULL,
+    [AG_Gedruckt] BIT NULL,
+    [RG_Gedruckt] BIT NULL,
+    [Gebucht] BIT NULL,
+    [Konto] VARCHAR(MAX) NULL,
+    [GegenKonto] VARCHAR(MAX) NULL,
+    [Rabatt] FLOAT NULL,
+    [Skonto] FLOAT NULL,
+    [Beschreibung] TEXT NULL,
+    [KalkulationsArt] VARCHAR(MAX) NULL,
+    [KalkulationNettoPreis] VARCHAR(MAX) NULL,
+    [KalkulationsMulti] FLOAT NULL,
+    [Art] INT NULL,
+    [SkontoZiel] SMALLINT NULL,
+    [ZahlungZiel] SMALLINT NULL,
+    [VorgangsNummer] VARCHAR(MAX) NULL,
+    [Abgeschlossen] BIT NULL,
+    [Kopieren] BIT NULL,
+    [Bezahlt] BIT NULL,
+    [GutschriftsNummer] VARCHAR(MAX) NULL,
+    [B_KundenNummer] INT NULL,
+    [B_Gruppe] INT NULL,
+    [B_Anrede] VARCHAR(MAX) NULL,
+    [B_Name1] VARCHAR(MAX) NULL,
+    [B_Name2] VARCHAR(MAX) NULL,
+    [B_Name3] VARCHAR(MAX) NULL,
+    [B_Strasse] VARCHAR(MAX) NULL,
+    [B_PLZ] VARCHAR(MAX) NULL,
+    [B_Ort] VARCHAR(MAX) NULL,
+    [MWST] FLOAT NULL,
+    [Sachbearbeiter] VARCHAR(MAX) NULL,
+    [ArbeitsAuftragsNummer] VARCHAR(MAX) NULL,
+    [ArbeitsauftragBemerkung] TEXT NULL,
+    [Monteur] VARCHAR(MAX) NULL,
+    [AusstattungsNummer] INT NULL,
+    [WartungsAuftragsNummer] VARCHAR(MAX) NULL,
+    [Hauswährung] SMALLINT NULL,
+    [Druckwährung] SMALLINT NULL,
+    [Suchname] VARCHAR(MAX) NULL,
+    [PreisGruppe] VARCHAR(MAX) NULL,
+    [MwstDruck] SMALLINT NULL,
+    [Gewerk] VARCHAR(MAX) NULL,
+    [Telefon] VARCHAR(MAX) NULL,
+    [B_Telefon] VARCHAR(MAX) NULL,
+    [SonderBemerkung] TEXT NULL,
+    [VorherAnrufen] BIT NULL,
+    [Erteilt_Am] DATETIME NULL,
+    [Erteilt_Durch] VARCHAR(MAX) NULL,
+    [Erteilt_Wie] VARCHAR(MAX) NULL,
+    [ABA_Status] VARCHAR(MAX) NULL,
+    [Kostenstelle_1] VARCHAR(MAX) NULL,
+    [Kostenstelle_2] VARCHAR(MAX) NULL,
+    [Termin] VARCHAR(MAX) NULL,
+    [Zeit] VARCHAR(MAX) NULL,
+    [Rechnungskopien] SMALLINT NULL,
+    [BankEinzug] BIT NULL,
+    [Bankname] VARCHAR(MAX) NULL,
+    [BLZ] VARCHAR(MAX) NULL,
+    [BankKonto] VARCHAR(MAX) NULL,
+    [KontoInhaber] VARCHAR(MAX) NULL,
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [FälligkeitsID] INT NULL,
+    [InterneInfo] VARCHAR(MAX) NULL,
+    [LagerBuchen] BIT NULL,
+    [B_Suchname] VARCHAR(MAX) NULL,
+    [WieBezahlt] SMALLINT NULL,
+    [ArbeitAnfang] DATETIME NULL,
+    [ArbeitEnde] DATETIME NULL,
+    [Mareon_Auftrag] BIT NULL,
+    [Mareon_AuftragsTyp] VARCHAR(MAX) NULL,
+    [Mareon_RechnungsTyp] VARCHAR(MAX) NULL,
+    [Mareon_EPSchlüssel] VARCHAR(MAX) NULL,
+    [Mareon_JobNummer] NVARCHAR(MAX) NULL,
+    [Mareon_InvoiceMareon] NVARCHAR(MAX) NULL,
+    [Mareon_InvoiceERP] NVARCHAR(MAX) NULL,
+    [Mareon_InvoiceAmount] FLOAT NULL,
+    [Mareon_RechnungGesendet] BIT NULL,
+    [Mareon_RechnungStatus] NVARCHAR(MAX) NULL,
+    [Mareon_Schätzkosten] FLOAT NULL,
+    [ZuHändenDrucken] BIT NULL,
+    [Kupferpreis] FLOAT NULL,
+    [ProvisionsEmpfänger] INT NULL,
+    [ProvisionsSatz] FLOAT NULL,
+    [LfdNr_Termin] NVARCHAR(MAX) NULL,
+    [P_Suchname] NVARCHAR(MAX) NULL,
+    [P_KundenNummer] INT NULL,
+    [P_Gruppe] INT NULL,
+    [P_Anrede] VARCHAR(MAX) NULL,
+    [P_Name1] NVARCHAR(MAX) NULL,
+    [P_Name2] NVARCHAR(MAX) NULL,
+    [P_Name3] NVARCHAR(MAX) NULL,
+    [P_Strasse] NVARCHAR(MAX) NULL,
+    [P_PLZ] NVARCHAR(MAX) NULL,
+    [P_Ort] NVARCHAR(MAX) NULL,
+    [P_Telefon] NVARCHAR(MAX) NULL,
+    [WB_KundenNummer] INT NULL,
+    [WB_Gruppe] INT NULL,
+    [RG_GedrucktAm] DATETIME NULL,
+    [AG_GedrucktAm] DATETIME NULL,
+    [LS_GedrucktAm] DATETIME NULL,
+    [ProjektNummer] NVARCHAR(10) NULL,
+    [Kommission] NVARCHAR(MAX) NULL,
+    [PDA_Status] SMALLINT NULL,
+    [Datum_Abgleich] DATETIME NULL,
+    [BilderDrucken] BIT NULL,
+    [Handy] VARCHAR(MAX) NULL,
+    [B_Handy] VARCHAR(MAX) NULL,
+    [Leerzeilen] SMALLINT NULL,
+    [AB_Gedruckt] BIT NULL,
+    [Land] NVARCHAR(MAX) NULL,
+    [B_Land] NVARCHAR(MAX) NULL,
+    [P_Land] NVARCHAR(MAX) NULL,
+    [AuftragsNummer] NVARCHAR(MAX) NULL,
+    [Para35aTextDrucken] BIT NULL,
+    [BearbeitungSperren] BIT NULL,
+    [AuftragErhaltenAm] DATETIME NULL,
+    [AuftragGedrucktAm] DATETIME NULL,
+    [AuftragGedruckt] BIT NULL,
+    [VertretenDurch] VARCHAR(MAX) NULL,
+    [GesamtBetrag] FLOAT NULL,
+    [GutschriftGedrucktAm] DATETIME NULL,
+    [GutschriftGedruckt] BIT NULL,
+    [VomMonteurFreigegeben] BIT NULL,
+    [ZurVerrechnungFreigegeben] BIT NULL,
+    [ArbeitsAuftragGedrucktAm] DATETIME NULL,
+    [ArbeitsAuftragGedruckt] BIT NULL,
+    [Lieferdatum] DATETIME NULL,
+    [LeistungsDatum] DATETIME NULL,
+    [AktuelleTerminNr] NVARCHAR(MAX) NULL,
+    [Vor_BestellNrUnter] BIT NULL,
+    [Vor_LangtextDrucken] BIT NULL,
+    [Vor_ÜberträgeDrucken] BIT NULL,
+    [Vor_MengenEinheitDrucken] BIT NULL,
+    [Vor_MengenEinheitExtraZeile] BIT NULL,
+    [Vor_RabattTextDrucken] BIT NULL,
+    [Vor_VorgangsNrUnter] BIT NULL,
+    [Vor_VorDruckPositionieren] BIT NULL,
+    [Vor_LSMitPreise] BIT NULL,
+    [Vor_AbAdresseImmerDrucken] BIT NULL,
+    [Vor_ExterneBemerkungDrucken] BIT NULL,
+    [Vor_TeilRechnungMitMwst] BIT NULL,
+    [Vor_Druckvorlage] INT NULL,
+    [Zeitmarke] ROWVERSION NOT NULL,
+    [Zeitspanne] NVARCHAR(MAX) NULL,
+    [MobilErfasst] BIT NULL,
+    [ZuschlagMulti] FLOAT NULL,
+    [ListeMulti] FLOAT NULL,
+    [Vor_LeerzeilenImPaket] BIT NULL,
+    [Termin_Dauer] FLOAT NULL,
+    [Termin_Art] INT NULL,
+    [ArbeitenAbgeschlossen] BIT NULL,
+    [ArbeitenNochOffen] BIT NULL,
+    [Mareon_RealJobNummer] NVARCHAR(MAX) NULL,
+    [Mareon_Barcode] NVARCHAR(MAX) NULL,
+    [StundenberichtPDF] NVARCHAR(MAX) NULL,
+    [Mareon_estg35a] INT NULL,
+    [Mareon_Mieterschaden] BIT NULL,
+    [Mareon_Versicherungsfall] BIT NULL,
+    [Vor_PosWahlfrei] BIT NULL,
+    [Mareon_RealSubUNR] NVARCHAR(MAX) NULL,
+    [Mareon_SubUNR] NVARCHAR(MAX) NULL,
+    [DurchgeführteArbeiten] TEXT NULL,
+    [HistorieText] TEXT NULL,
+    [MesswerteText] TEXT NULL,
+    [AusstattungText] TEXT NULL,
+    [Name4] TEXT NULL,
+    [B_Name4] TEXT NULL,
+    [SammelRgNr] VARCHAR(MAX) NULL,
+    [IDBankverbindung] INT NULL,
+    [Mareon_PN] NVARCHAR(MAX) NULL,
+    [Mareon_UNR] NVARCHAR(MAX) NULL,
+    [Erinnern] BIT NULL,
+    [ErinnerungAm] DATETIME NULL,
+    [SkontoZielZuMonatsEnde] BIT NULL,
+    [ZahlzielZuMonatsEnde] BIT NULL,
+    [Mareon_IsPDFVorhanden] BIT NULL,
+    [OZMASKE] NVARCHAR(MAX) NULL,
+    [StartOZ] NVARCHAR(MAX) NULL,
+    [OZSchrittweite] SMALLINT NULL,
+    [AW_Taktung] SMALLINT NULL,
+    CONSTRAINT [PK_KleinteilKopf] PRIMARY KEY ([Nummer])
+);
+GO
+
+-- Kleinteil_Adr (typed DataSet tblKleinteil_Adr in 054_QuateroRegieauftragDatenzugriff)
+IF OBJECT_ID('Kleinteil_Adr') IS NULL
+CREATE TABLE [dbo].[Kleinteil_Adr] (
+    [KopfNummer] VARCHAR(10) NOT NULL,
+    [AuftragStatus] INT NOT NULL,
+    [Gruppe] TINYINT NOT NULL,
+    [AdrGruppe] TINYINT NOT NULL,
+    [AdrNummer] INT NOT NULL,
+    [gesperrt] BIT NOT NULL,
+    [SuchName] NVARCHAR(MAX) NULL,
+    [Anrede] NVARCHAR(MAX) NULL,
+    [Name1] NVARCHAR(MAX) NULL,
+    [Name2] NVARCHAR(MAX) NULL,
+    [Name3] TEXT NULL,
+    [Name4] NVARCHAR(MAX) NULL,
+    [zuHänden] NVARCHAR(MAX) NULL,
+    [AnsprPartner] NVARCHAR(MAX) NULL,
+    [eMail] NVARCHAR(MAX) NULL,
+    [Telefon] NVARCHAR(MAX) NULL,
+    [Handy] NVARCHAR(MAX) NULL,
+    [Fax] NVARCHAR(MAX) NULL,
+    [Straße] NVARCHAR(MAX) NULL,
+    [Land] NVARCHAR(MAX) NULL,
+    [LandBez] NVARCHAR(MAX) NULL,
+    [PLZ] NVARCHAR(MAX) NULL,
+    [Ort] NVARCHAR(MAX) NULL,
+    [Bemerkung] TEXT NULL,
+    [ILN] NVARCHAR(MAX) NULL,
+    [UStIdent] NVARCHAR(MAX) NULL,
+    [Bankname] NVARCHAR(MAX) NULL,
+    [IBAN] NVARCHAR(MAX) NULL,
+    [BIC] NVARCHAR(MAX) NULL,
+    [Bankeinzug] BIT NOT NULL,
+    [MandatsDatum] DATETIME NULL,
+    [MandatsNummer] NVARCHAR(MAX) NULL,
+    [Kontoinhaber] NVARCHAR(MAX) NULL,
+    [Steuernummer] NVARCHAR(MAX) NULL,
+    CONSTRAINT [PK_Kleinteil_Adr] PRIMARY KEY ([KopfNummer], [AuftragStatus], [Gruppe])
+);
+GO
+
+-- Kleinteil_Bemerkung (typed DataSet tblKleinteil_Bemerkung in 054_QuateroRegieauftragDatenzugriff)
+IF OBJECT_ID('Kleinteil_Bemerkung') IS NULL
+CREATE TABLE [dbo].[Kleinteil_Bemerkung] (
+    [AuftragNr] VARCHAR(10) NOT NULL,
+    [AuftragStatus] INT NOT NULL,
+    [SonstKey] VARCHAR(10) NOT NULL,
+    [LfdNr] SMALLINT NOT NULL,
+    [Datum] DATETIME NULL,
+    [Bearbeiter] VARCHAR(30) NULL,
+    [Wiedervorlage] BIT NOT NULL,
+    [WiedervorlageDatum] DATETIME NULL,
+    [Erfasser] VARCHAR(MAX) NULL,
+    [Notiz] TEXT NULL,
+    CONSTRAINT [PK_Kleinteil_Bemerkung] PRIMARY KEY ([AuftragNr], [AuftragStatus], [SonstKey], [LfdNr])
+);
+GO
+
+-- Kleinteil_Heatinglabel (typed DataSet tblKleinteil_Heatinglabel in 054_QuateroRegieauftragDatenzugriff)
+IF OBJECT_ID('Kleinteil_Heatinglabel') IS NULL
+CREATE TABLE [dbo].[Kleinteil_Heatinglabel] (
+    [Nummer] VARCHAR(10) NOT NULL,
+    [Anlagenfunktion] TINYINT NOT NULL,
+    [Anlagentyp] TINYINT NOT NULL,
+    [Lastprofil] TINYINT NOT NULL,
+    [Einbausituation] TINYINT NOT NULL,
+    [Solarverwendung] TINYINT NOT NULL,
+    [LieferantVerbundanlage] VARCHAR(35) NULL,
+    CONSTRAINT [PK_Kleinteil_Heatinglabel] PRIMARY KEY ([Nummer])
+);
+GO
+
+-- Kleinteil_Positionen_CU (typed DataSet tblKleinteil_Positionen_CU in 054_QuateroRegieauftragDatenzugriff)
+IF OBJECT_ID('Kleinteil_Positionen_CU') IS NULL
+CREATE TABLE [dbo].[Kleinteil_Positionen_CU] (
+    [KopfNummer] VARCHAR(10) NOT NULL,
+    [AuftragStatus] INT NOT NULL,
+    [LaufendeNummer] INT NOT NULL,
+    [MaterialArt] INT NOT NULL,
+    [Gewicht] FLOAT NOT NULL,
+    [Preisbasis] FLOAT NOT NULL,
+    CONSTRAINT [PK_Kleinteil_Positionen_CU] PRIMARY KEY ([KopfNummer], [AuftragStatus], [LaufendeNummer])
+);
+GO
+
+-- Kleinteil_Projekt_Verrechnung (typed DataSet tblKleinteil_Projekt_Verrechnung in 054_QuateroRegieauftragDatenzugriff)
+IF OBJECT_ID('Kleinteil_Projekt_Verrechnung') IS NULL
+CREATE TABLE [dbo].[Kleinteil_Projekt_Verrechnung] (
+    [Herkunft] TINYINT NOT NULL,
+    [KopfNummer] VARCHAR(10) NOT NULL,
+    [AuftragNr] VARCHAR(10) NOT NULL,
+    [AuftragStatus] INT NOT NULL,
+    [SonstKey] VARCHAR(10) NOT NULL,
+    [LfdZaehler] INT NOT NULL,
+    [RegieZaehler] INT NULL,
+    CONSTRAINT [PK_Kleinteil_Projekt_Verrechnung] PRIMARY KEY ([Herkunft], [KopfNummer], [AuftragNr], [AuftragStatus], [SonstKey], [LfdZaehler])
+);
+GO
+
+-- Kleinteil_Rundungstabelle (typed DataSet tblKleinteil_Rundungstabelle in 054_QuateroRegieauftragDatenzugriff)
+IF OBJECT_ID('Kleinteil_Rundungstabelle') IS NULL
+CREATE TABLE [dbo].[Kleinteil_Rundungstabelle] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [AuftragNr] VARCHAR(10) NOT NULL,
+    [VonWert] FLOAT NOT NULL,
+    [AufWert] FLOAT NOT NULL,
+    [RundungAuf] INT NOT NULL,
+    CONSTRAINT [PK_Kleinteil_Rundungstabelle] PRIMARY KEY ([ID])
+);
+GO
+
+-- TmpRegieDrucktabelle (typed DataSet tblTmpRegieDrucktabelle in 054_QuateroRegieauftragDatenzugriff)
+IF OBJECT_ID('TmpRegieDrucktabelle') IS NULL
+CREATE TABLE [dbo].[TmpRegieDrucktabelle] (
+    [ProgID] VARCHAR(20) NOT NULL,
+    [VorgangNr] VARCHAR(15) NOT NULL,
+    [SortID] INT NOT NULL,
+    [LfdNr] INT NULL,
+    [Zeilentyp] VARCHAR(MAX) NULL,
+    [Bezeichnung] TEXT NULL,
+    [Menge] FLOAT NULL,
+    [EP] FLOAT NULL,
+    [GP] FLOAT NULL,
+    [DruckMenge] VARCHAR(MAX) NULL,
+    [DruckEP] VARCHAR(MAX) NULL,
+    [DruckGP] VARCHAR(MAX) NULL,
+    [Einheit] VARCHAR(MAX) NULL,
+    [Position] VARCHAR(MAX) NULL,
+    [TextAusDatei] TEXT NULL,
+    [BildAusDatei] TEXT NULL,
+    [MWSTSatz] SMALLINT NULL,
+    [IsPaketPos] BIT NULL,
+    [IsUnterPos] BIT NULL,
+    [ControlString] VARCHAR(MAX) NULL,
+    [LohnEP] FLOAT NULL,
+    [MaterialEP] FLOAT NULL,
+    [LohnGP] FLOAT NULL,
+    [MaterialGP] FLOAT NULL,
+    [LohnGPRaw] FLOAT NULL,
+    [MaterialGPRaw] FLOAT NULL,
+    [InfoPreis] VARCHAR(MAX) NULL,
+    [LohnMinEinzel] FLOAT NULL,
+    [LohnMinGesamt] FLOAT NULL,
+    [Bez1] TEXT NULL,
+    [Bez2] TEXT NULL,
+    [Bez3] TEXT NULL,
+    [Bez4] TEXT NULL,
+    [Bez5] TEXT NULL,
+    [Bez6] TEXT NULL,
+    [Bez7] TEXT NULL,
+    [Bez8] TEXT NULL,
+    [Bez9] TEXT NULL,
+    [Bez10] TEXT NULL,
+    [NichtDrucken] BIT NULL,
+    [DruckLohnEP] FLOAT NULL,
+    [DruckMaterialEP] FLOAT NULL,
+    [ArtikelNummer] VARCHAR(MAX) NULL,
+    [BestellNummer] VARCHAR(MAX) NULL,
+    [IsBeschreibungsPos] BIT NULL,
+    [Par35AnteilEP] FLOAT NULL,
+    [Par35AnteilGP] FLOAT NULL,
+    [Par35AnteilGPRaw] FLOAT NULL,
+    [Listenpreis] FLOAT NULL,
+    [Zeitstempel] ROWVERSION NULL,
+    CONSTRAINT [PK_TmpRegieDrucktabelle] PRIMARY KEY ([ProgID], [VorgangNr], [SortID])
+);
+GO

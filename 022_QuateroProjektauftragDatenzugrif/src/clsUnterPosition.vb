@@ -6,7 +6,7 @@ Imports Quatero.Artikel.Daten.Sätze
 Imports Quatero.Drucken.Allgemein
 Imports Quatero.GOBD
 Imports Quatero.ProjektRegieauftrag.Basis
-Imports Quatero.Projektauftrag.Datenzugriff.Quatero.Strings
+Imports Quatero.Strings
 
 <Serializable()>
 Public Class clsUnterposition

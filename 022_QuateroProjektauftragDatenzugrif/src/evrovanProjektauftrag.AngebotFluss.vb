@@ -1,7 +1,7 @@
 Option Compare Text
 Imports System.Linq
 Imports Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftragSystem
-Imports Quatero.Projektauftrag.Datenzugriff.Quatero.Strings
+Imports Quatero.Strings
 Imports Quatero.Regieauftrag.Datenzugriff.evrovanRegieauftrag
 Imports System.Data.SqlClient
 Imports Quatero.Projektauftrag.Datenzugriff.DAL

@@ -10,6 +10,7 @@ Imports Quatero.Basis.Vorgaben.clsVorgaben
 
 
 Partial Public Class evrovanProjektauftrag
+    Inherits Quatero.Basis.evrovanProjektauftrag
 
 #Region "Public: Konstante"
 

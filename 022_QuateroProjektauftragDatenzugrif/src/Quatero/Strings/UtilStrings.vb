@@ -1,6 +1,6 @@
 Option Compare Text
 
-Namespace Quatero.Strings
+Namespace Global.Quatero.Strings
 Module UtilStrings
     Private Const ForbiddenDirChars As String = "\/:*?""<>|"
     ''' <summary>

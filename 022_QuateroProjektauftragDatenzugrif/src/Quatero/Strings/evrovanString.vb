@@ -3,7 +3,7 @@ Option Strict Off
 Option Explicit On
 Imports System.Windows.Forms
 
-Namespace Quatero.Strings
+Namespace Global.Quatero.Strings
 	''' <summary>
 	''' Holds a text value that may be plain text or RTF, plus a 1-based list of the parts appended
 	''' to it. Option Compare Text makes every =, InStr and Left comparison in this file

@@ -1,4 +1,4 @@
-Namespace Quatero.Utils
+Namespace Global.Quatero.Utils
 	''' <summary>
 	''' Wraps a SqlCommand and writes entries to the table TMPDruck_Debug through a second command
 	''' on the same connection.

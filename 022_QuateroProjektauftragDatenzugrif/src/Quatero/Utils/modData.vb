@@ -2,7 +2,7 @@ Option Compare Text
 Option Explicit On
 Option Strict On
 
-Namespace Quatero.Utils
+Namespace Global.Quatero.Utils
 	''' <summary>Utility-Funktionen für den Umgang mit Daten allgemeiner <c>Type</c></summary>
 	Public Module modData
 		''' <summary>
