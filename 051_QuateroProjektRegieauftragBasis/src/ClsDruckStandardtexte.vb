@@ -11,7 +11,7 @@ Imports System.Globalization
 ''' defaults as a tree, walked with MoveFirst, MoveNext and the Cur functions.
 ''' </summary>
 Public Class ClsDruckStandardtexte
-    Inherits Quatero.Basis.Vorgaben.clsVorgaben
+    Inherits clsVorgaben
 
 
 #Region "Member"

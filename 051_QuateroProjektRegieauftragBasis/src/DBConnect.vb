@@ -33,32 +33,32 @@ Public Class DBConnect
     ''' </summary>
     Public Shared Sub LogProjekt2(T As String, Optional Level As Integer = 0)
         If Level >= intAusgabeLevelProjekt Then
-            ProgLog.Anlegen(ProgLog.EvrovanModul.Projektauftrag, T)
+            ProgLog.Anlegen(ProgLog.EvrovanModul.Auftrag, T)
         End If
     End Sub
 
     Public Shared Sub LogProjekt(AuftragNr As String, T As String, Optional Level As Integer = 0)
         If Level >= intAusgabeLevelProjekt Then
-            ProgLog.Anlegen(ProgLog.EvrovanModul.Projektauftrag, "PJ '" & AuftragNr & "':" & T)
+            ProgLog.Anlegen(ProgLog.EvrovanModul.Auftrag, "PJ '" & AuftragNr & "':" & T)
         End If
     End Sub
 
     Public Shared Sub LogProjekt(AuftragNr As String, AuftragStatus As evrovanProjektauftrag.TypAuftragStatus, SonstKey As String, T As String, Optional Level As Integer = 0)
         If Level >= intAusgabeLevelProjekt Then
             ' The status is written as its number, for example "PJ '4711',2,'X':text".
-            ProgLog.Anlegen(ProgLog.EvrovanModul.Projektauftrag, "PJ '" & AuftragNr & "'," & AuftragStatus & ",'" & SonstKey & "':" & T)
+            ProgLog.Anlegen(ProgLog.EvrovanModul.Auftrag, "PJ '" & AuftragNr & "'," & AuftragStatus & ",'" & SonstKey & "':" & T)
         End If
     End Sub
 
     Public Shared Sub LogRegie(AuftragNr As String, T As String, Optional Level As Integer = 0)
         If Level >= intAusgabeLevelRegie Then
-            ProgLog.Anlegen(ProgLog.EvrovanModul.Regieauftrag, "KT '" & AuftragNr & "':" & T)
+            ProgLog.Anlegen(ProgLog.EvrovanModul.Kleinteile, "KT '" & AuftragNr & "':" & T)
         End If
     End Sub
 
     Public Shared Sub LogRegie(AuftragNr As String, AuftragStatus As evrovanProjektauftrag.TypAuftragStatus, SonstKey As String, T As String, Optional Level As Integer = 0)
         If Level >= intAusgabeLevelRegie Then
-            ProgLog.Anlegen(ProgLog.EvrovanModul.Regieauftrag, "KT '" & AuftragNr & "'," & AuftragStatus & ",'" & SonstKey & "':" & T)
+            ProgLog.Anlegen(ProgLog.EvrovanModul.Kleinteile, "KT '" & AuftragNr & "'," & AuftragStatus & ",'" & SonstKey & "':" & T)
         End If
     End Sub
 

@@ -303,7 +303,7 @@ Public Class ProjektRegieGlobals
                                           Optional LfdNr As String = "")
         Dim xText As String
         ' PJ is used for Projektauftrag and KT for any other source.
-        xText = "{0} für " & IIf(Quelle = ProgLog.EvrovanModul.Projektauftrag, "PJ", "KT") & " Vorgang '" & AuftragNr & "' manuell angefordert" & _
+        xText = "{0} für " & IIf(Quelle = ProgLog.EvrovanModul.Auftrag, "PJ", "KT") & " Vorgang '" & AuftragNr & "' manuell angefordert" & _
                 SonstKey & IIf(LfdNr <> "", ": LfdNr:'" & LfdNr & "'", "")
         Anlegen(Quelle, xText.Replace("{0}", evrovanProjektauftrag.GetSonstKeyBezeichnungFürLog(Art)))
     End Sub

@@ -1111,7 +1111,7 @@ ByVal Z As Generic.List(Of Quatero.ProjektRegieauftrag.Basis.clsPositionFehlerWa
     ''' UStIdent, Kontoinhaber, Mobil and Briefanrede are not copied and keep their current
     ''' values.
     ''' </summary>
-    Public Sub CopyFrom(Quell As clsBaseAdresse)
+    Public Overloads Sub CopyFrom(Quell As clsBaseAdresse)
         Me.Nummer = Quell.Nummer
         Me.AuftragAdrGruppe = Quell.AuftragAdrGruppe
         ' AdrArtNr is taken over only when the source belongs to another AuftragNr and this

@@ -84,7 +84,7 @@ Public MustInherit Class clsBaseFileImportExport
   ''' <param name="FileList">Das Array, in das die extrahierten Dateinamen
   ''' hineinkopiert werden sollen</param>
   Public Shared Sub UnzipFile(ByVal Dateiname As String, ByVal Zielverzeichnis As String, ByRef FileList() As String)
-    Dim z As New ZipFile(Dateiname)
+    Dim z As New Ionic.Zip.ZipFile(Dateiname)
     Dim i As Integer = 0
 
     ' Every entry name is checked before anything is extracted. If one entry resolves outside

@@ -427,7 +427,7 @@ Public MustInherit Class clsBasePositionCollection
 #End Region
 
 #Region "CreateNeuePosition"
-    Public MustOverride Sub CopyPositionen(ByVal PosToCopyCol As Collection, ByVal EinfügenVor As clsBaseProjektRegiePosition, ByVal Kopieroptionen As ProjektRegieGlobals.TypPositionKopieroptionen, ByVal OZNeuBerechnen As Boolean)
+    Public MustOverride Overloads Sub CopyPositionen(ByVal PosToCopyCol As Collection, ByVal EinfügenVor As clsBaseProjektRegiePosition, ByVal Kopieroptionen As ProjektRegieGlobals.TypPositionKopieroptionen, ByVal OZNeuBerechnen As Boolean)
 
     Public Overrides Function FormatLfdNummer(ByVal LfdNr As Integer) As String
         ' Six-digit zero padding keeps string order equal to numeric order. Example: 42 becomes

@@ -47,7 +47,7 @@ Implements INotifyPropertyChanged.PropertyChanged
         Throw New NotImplementedException()
     End Sub
 
-    Public Overrides Sub Write(m_fs As Integer)
+    Public Overrides Sub Write(m_fs As IO.StreamWriter)
         Throw New NotImplementedException()
     End Sub
 
@@ -64,7 +64,7 @@ Implements INotifyPropertyChanged.PropertyChanged
     ''' <summary>
     ''' Callers must handle Nothing here.
     ''' </summary>
-    Public Overrides Function PaketKalkulieren(MittelwerteBerechnen As Boolean) As clsKalkulationDetails
+    Public Overrides Function PaketKalkulieren(MittelwerteBerechnen As Boolean, DruckwerteKalkulieren As Boolean) As clsKalkulationDetails
         Return Nothing
     End Function
 

@@ -224,7 +224,7 @@ Public MustInherit Class clsErPLabelVerarbeitung
                     End Try
                     If blnOK Then
                         Try
-                            abPDFContent = Convert.FromBase64String(StrPDFData)
+                            abPDFContent = System.Convert.FromBase64String(StrPDFData)
                         Catch ex As Exception
                             blnOK = False
                             MsgBox("Heatinglabel Fehler 02: " & ex.Message & vbCrLf & "Base64 String kann nicht in PDF Datei gewandelt werden")

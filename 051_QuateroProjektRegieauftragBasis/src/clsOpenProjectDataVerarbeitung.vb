@@ -468,11 +468,11 @@ Public Class clsOpenProjectDataVerarbeitung
             Throw New NotImplementedException
         End Sub
 
-        Public Overloads Overrides Function PaketKalkulieren(ByVal MittelwerteBerechnen As Boolean, ByVal DruckwerteKalkulieren As Boolean) As Basis.clsKalkulationDetails Implements IProjektRegieVorgang.PaketKalkulieren
+        Public Overloads Overrides Function PaketKalkulieren(ByVal MittelwerteBerechnen As Boolean, ByVal DruckwerteKalkulieren As Boolean) As Basis.clsKalkulationDetails
             Throw New NotImplementedException
         End Function
 
-        Public Overloads Overrides Function PositionKalkulieren() As Basis.clsKalkulationDetails Implements IProjektRegieVorgang.PositionKalkulieren
+        Public Overloads Overrides Function PositionKalkulieren() As Basis.clsKalkulationDetails
             Throw New NotImplementedException
         End Function
 
@@ -504,7 +504,7 @@ Public Class clsOpenProjectDataVerarbeitung
 
         'include Version 129: Neues Flag für ZUGFeRD Kopfdaten
         Public Event ZUGFeRDDatenChanged() Implements IProjektRegieVorgang.ZUGFeRDDatenChanged
-        Public Sub RaiseEvent_ZUGFeRDDatenChanged()
+        Public Sub RaiseEvent_ZUGFeRDDatenChanged() Implements IProjektRegieVorgang.RaiseEvent_ZUGFeRDDatenChanged
             RaiseEvent ZUGFeRDDatenChanged()
         End Sub
 
@@ -812,7 +812,7 @@ Public Class clsOpenProjectDataVerarbeitung
                                         bVarianteAngelegt = True
                                     End If
                                 Catch ex As Exception
-                                    ProgLog.Anlegen(ProgLog.EvrovanModul.ProjektRegie2006, "SupplierID ermitteln", ex)
+                                    ProgLog.Anlegen(ProgLog.EvrovanModul.Auftrag, "SupplierID ermitteln", ex)
                                 End Try
                             Case cMarkerARTNO
                                 ' Order numbers are cut to 15 characters; an 18-character ARTNO

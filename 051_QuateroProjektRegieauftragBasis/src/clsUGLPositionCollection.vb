@@ -179,11 +179,11 @@ Public Class clsUGLPositionCollection
 
     Private PositionenVorCopyMoveMarkieren As ObservableCollection(Of clsBaseProjektRegiePosition)
 
-    Protected Overrides Sub BeforeCopyPositionen(c As Collection, EinfügenVor As Basis.Datentypen.clsBasePosition)
+    Protected Overrides Sub BeforeCopyPositionen(c As Collection, EinfügenVor As Quatero.Basis.Datentypen.clsBasePosition)
         MyBase.BeforeCopyPositionen(c, EinfügenVor)
         LöschungenVorCopyMove(c, Nothing)
     End Sub
-    Protected Overrides Sub AfterCopyPosition(OrigPosition As Basis.Datentypen.clsBasePosition, CopyPos As Basis.Datentypen.clsBasePosition)
+    Protected Overrides Sub AfterCopyPosition(OrigPosition As Quatero.Basis.Datentypen.clsBasePosition, CopyPos As Quatero.Basis.Datentypen.clsBasePosition)
         ' Each copy takes the next counter. Example: with max 7, three copies get 8, 9 and 10, and
         ' PosNrHW becomes "0000000008" to "0000000010".
         intMaxZaehler += 1
@@ -212,7 +212,7 @@ Public Class clsUGLPositionCollection
         Return Zähler
     End Function
 
-    Public Overrides Sub DeleteFromDataTable(Pos As Basis.Datentypen.clsBasePosition)
+    Public Overrides Sub DeleteFromDataTable(Pos As Quatero.Basis.Datentypen.clsBasePosition)
         Return
     End Sub
 
@@ -242,26 +242,26 @@ Public Class clsUGLPositionCollection
     Private Sub ItemsCollectionChanged(sender As Object, e As Specialized.NotifyCollectionChangedEventArgs)
         MyPropertyChanged("DetailsExportierenEnabled")
     End Sub
-    Public Overrides Function CreatePosition() As Basis.Datentypen.clsBasePosition
+    Public Overrides Function CreatePosition() As Quatero.Basis.Datentypen.clsBasePosition
         ' Always a fresh P record on a new row of DTLaumPos. The overloads below ignore their
         ' arguments.
         Dim NewPos As New clsUGLSatz_P(Me, ParentUGLImportExport.DTLaumPos.NewLaum_PositionenRow)
         Return NewPos
     End Function
 
-    Public Overrides Function CreatePosition(objRow As DataRow) As Basis.Datentypen.clsBasePosition
+    Public Overrides Function CreatePosition(objRow As DataRow) As Quatero.Basis.Datentypen.clsBasePosition
         Return CreatePosition()
     End Function
 
-    Public Overrides Function CreatePosition(CreateNewDataRow As Boolean) As Basis.Datentypen.clsBasePosition
+    Public Overrides Function CreatePosition(CreateNewDataRow As Boolean) As Quatero.Basis.Datentypen.clsBasePosition
         Return CreatePosition()
     End Function
 
-    Public Overrides Function InsertPositionInDB(LfdNummer() As String, Zeilentyp As Integer) As ObjectModel.Collection(Of Basis.Datentypen.clsBasePosition)
+    Public Overrides Function InsertPositionInDB(LfdNummer() As String, Zeilentyp As Integer) As ObjectModel.Collection(Of Quatero.Basis.Datentypen.clsBasePosition)
         Return Nothing
     End Function
 
-    Public Overrides Function PosEqualsDataRow(Pos As Basis.Datentypen.clsBasePosition, Row As DataRow) As Boolean
+    Public Overrides Function PosEqualsDataRow(Pos As Quatero.Basis.Datentypen.clsBasePosition, Row As DataRow) As Boolean
         Return True
     End Function
 

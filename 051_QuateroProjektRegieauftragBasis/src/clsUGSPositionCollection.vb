@@ -24,6 +24,10 @@ Public Class clsUGSPositionCollection
         MyBase.CopyPositionen(PosToCopyCol, EinfügenVor)
     End Sub
 
+    Public Overrides Function GetMWSTSatz(AMWSTID As Byte) As Double
+        Throw New System.NotImplementedException()
+    End Function
+
     Public Overrides Function CreateItemsCollection() As Object
         Return New Collection
     End Function

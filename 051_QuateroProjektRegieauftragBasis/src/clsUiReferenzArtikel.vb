@@ -78,7 +78,7 @@ Implements INotifyPropertyChanged
 
     Public Overrides Property IsPaketPos As Boolean
 
-    Public Overrides Property Zeilentyp As AuftragPositionsarten
+    Public Overrides Property Zeilentyp As evrovanProjektauftrag.AuftragPositionsarten
 
     Private Event CallPropertyChanged1 As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
 

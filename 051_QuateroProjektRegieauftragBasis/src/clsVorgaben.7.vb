@@ -286,7 +286,7 @@ Partial Public Class clsVorgaben
     ''' and "FILES" gives "D:\Daten\Projektauftrag\4711\FILES\". The result always ends with "\".
     ''' </summary>
     Private Shared Function GetAuftragRegieDateiablagePfad(ByVal Art As String, ByVal AuftragNr As String, ByVal AblagePfadname As String) As String
-        Dim O As String = ProgPfad.DatenPfad & Art & "\" & MakeValidDirName(AuftragNr) & "\" & AblagePfadname
+        Dim O As String = App.ProgPfad.DatenPfad & Art & "\" & MakeValidDirName(AuftragNr) & "\" & AblagePfadname
         ' CreateDirectory also creates missing parent folders, so nested names like "FILES\Aufmaß"
         ' work in one call. Every path getter may therefore create folders on disk, and IO errors
         ' reach the caller.
@@ -337,13 +337,13 @@ Partial Public Class clsVorgaben
     Public ReadOnly Property MemomeisterAktiv As Boolean
         Get
             ' No state of its own; reflects the global flag at the time of each read.
-            Return Globals.MemoMeisterAktiv
+            Return App.Globals.MemoMeisterAktiv
         End Get
     End Property
 
     Public ReadOnly Property DigitaleProjektmappeAktiv As Boolean
         Get
-            Return Globals.DigitaleProjektmappeAktiv
+            Return App.Globals.DigitaleProjektmappeAktiv
         End Get
     End Property
 

@@ -60,7 +60,7 @@ Partial Public Class clsVorgaben
     Private objArtikel_Mareon_HKZ As VorgabeStr
 
     Private Const cAUFTR_LastAufmaßPosMerken As String = "AUFTR_LastAufmaßPosMerken"
-    Private Const Key_MaterialEKRohstoffZuschlaegeKalkulieren As String = "Artikel_MitKupferzuschlag"
+    Private Const Key_Artikel_MitKupferzuschlag As String = "Artikel_MitKupferzuschlag"
     Private Const cAUFTR_Aufmass_KopierePaketPosLVMenge As String = "AUFTR_Aufmass_KopierePaketPosLVMenge"
     Private Const cAUFTR_Aufmass_KopiereZuschlagPosLVMenge As String = "AUFTR_Aufmass_KopiereZuschlagPosLVMenge"
     Private objAUFTR_NettoRechbetragText As VorgabeStr
@@ -179,7 +179,7 @@ Partial Public Class clsVorgaben
         ' The key constant is named differently from this property. Any nonzero stored value
         ' counts as true.
         If objArtikel_MitKupferzuschlag Is Nothing Then
-            objArtikel_MitKupferzuschlag = New VorgabeInt(Key_MaterialEKRohstoffZuschlaegeKalkulieren, 0, False)
+            objArtikel_MitKupferzuschlag = New VorgabeInt(Key_Artikel_MitKupferzuschlag, 0, False)
             objColVorgabeObjekte.Add(objArtikel_MitKupferzuschlag)
         End If
         Return objArtikel_MitKupferzuschlag.Wert <> 0
