@@ -32,13 +32,13 @@ Module Module1
     End Function
 
 
-    Public Function Service_MakeSoapUrl(ServerNr As ServerNrEnum, Typ As UrlTyp) As String
+    Public Function Service_MakeSoapUrl(ServerNr As WebService.ServerNrEnum, Typ As UrlTyp) As String
         Dim url As String = ""
         Service_MakeUrl(ServerNr, Typ, url)
         Return url
     End Function
 
-    Private Sub Service_MakeUrl(ServerNr As ServerNrEnum, ByVal Typ As Integer, ByRef url As String)
+    Private Sub Service_MakeUrl(ServerNr As WebService.ServerNrEnum, ByVal Typ As Integer, ByRef url As String)
         Dim server As String = ""
         Select Case ServerNr
             Case 1  'dorderelServer (lokal)

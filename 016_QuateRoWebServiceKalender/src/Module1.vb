@@ -11,7 +11,7 @@ Module Module1
         MapsApi = 1
     End Enum
 
-    Private Const EvrovanZertifikat As String = "G1ZdeGy};14P"
+    Friend Const EvrovanZertifikat As String = "G1ZdeGy};14P"
 
     Public Sub ServiceInit(ByRef soap As SoapHttpClientProtocol, ByVal Evrovan_ServerNr As Integer, ByVal Typ As UrlTyp)
         ' Zertifikatsprüfung

@@ -305,7 +305,7 @@ Partial Public Class BrinoTec
         Select Case Typ
             Case UrlTyp.EvrovanConnect
                 servicename = "EvrovanConnect.asmx"
-            Case UrlTyp.ArtikelDeepLink
+            Case UrlTyp.ArtikelDeeplLink
                 servicename = "ArtikelDeepLink.aspx"
             Case UrlTyp.EvrovanMareon
                 servicename = "EvrovanMareon.asmx"

@@ -11,10 +11,6 @@ Imports System.Security.Cryptography.X509Certificates
 Partial Public Class BrinoTec
 
     ''' <summary>
-    ''' The service's own identification string, sent as the first argument of every SOAP call.
-    ''' </summary>
-    Private Const EvrovanZertifikat As String = "YOUR_SERVICE_CERTIFICATE"
-    ''' <summary>
     ''' This is in milliseconds: 180000 is 3 minutes.
     ''' </summary>
     Private Const EvrovanService_Timeout As Integer = 180000

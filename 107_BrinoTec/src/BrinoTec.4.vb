@@ -8,7 +8,6 @@ Imports System.IO
 #End Region
 
 Partial Public Class BrinoTec
-    Private Const EvrovanZertifikat As String = "ZERTIFIKAT_PLATZHALTER"
 
     ''' <summary>
     ''' Returns true only when datei resolves to a path inside basis. GetFullPath resolves ".."

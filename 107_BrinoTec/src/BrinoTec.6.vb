@@ -1,7 +1,6 @@
 Option Strict On
 Option Explicit On
 
-Imports System.Net.Security.RemoteCertificateValidationCallback
 Imports System.Data
 Imports System.Data.SqlClient
 Imports System.Data.SqlTypes

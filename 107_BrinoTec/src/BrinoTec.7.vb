@@ -10,8 +10,6 @@ Imports System.Web.Services.Protocols
 
 Partial Public Class BrinoTec
 
-    Private Const EvrovanZertifikat As String = "YOUR_SERVICE_KEY"
-    Private Const EvrovanService_Timeout As Integer = 3 * 60 * 1000
 
 
     'Aufruf 

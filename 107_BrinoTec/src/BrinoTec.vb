@@ -563,7 +563,7 @@ Public Class EvrovanConnectService
 
         MyBase.New()
         System.Diagnostics.Debug.WriteLine("EvrovanConnectService.New()")
-        ServiceInit(Me, Evrovan_ServerNr, UrlTyp.EvrovanConnect)
+        BrinoTec.ServiceInit(Me, Evrovan_ServerNr, BrinoTec.UrlTyp.EvrovanConnect)
     End Sub
 End Class
 Public Class NotebookAbgleichService
@@ -577,7 +577,7 @@ Public Class NotebookAbgleichService
         ' Proxy is cleared before ServiceInit runs. EvrovanConnectService leaves its Proxy
         ' untouched.
         Proxy = Nothing
-        ServiceInit(Me, Evrovan_ServerNr, UrlTyp.NotebookAbgleich)
+        BrinoTec.ServiceInit(Me, Evrovan_ServerNr, BrinoTec.UrlTyp.NotebookAbgleich)
 
     End Sub
 End Class
