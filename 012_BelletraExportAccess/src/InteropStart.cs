@@ -88,7 +88,7 @@ public class InteropStart : InteropStart._InteropStart
 
 			// The connection string must be set before App.Init runs; setConnectionString can
 			// override it afterwards.
-			SQLConnect.ConnectionString = SqlHilf.GetSQLADOString(RegistryStr.GetSetting(RegistrySection.Datenbank, "ODBC_Connect"), false);
+			SqlConnect.ConnectionString = SqlHilf.GetSQLADOString(RegistryStr.GetSetting(RegistrySection.Datenbank, "ODBC_Connect"), false);
       App.Init();
 		}
 
@@ -99,7 +99,7 @@ public class InteropStart : InteropStart._InteropStart
 
 		public void setConnectionString(string strCon)
 		{
-      SQLConnect.ConnectionString = SqlHilf.GetSQLADOString(strCon, false);
+      SqlConnect.ConnectionString = SqlHilf.GetSQLADOString(strCon, false);
 		}
 
 
@@ -125,7 +125,7 @@ public class InteropStart : InteropStart._InteropStart
     /// </summary>
     public bool sendeERechnung(string Nummer, bool isDebugModus = false)
     {
-      return Belletra.Export.Access.clsERechnung.SendeRechnung(Nummer, isDebugModus);
+      return Belletra.Export.clsERechnung.SendeRechnung(Nummer, isDebugModus);
     }
 
 
@@ -150,17 +150,17 @@ public class InteropStart : InteropStart._InteropStart
 
     public bool Export_MediaControlVerkaufsdaten(System.DateTime VonDatum, System.DateTime BisDatum)
     {
-      return Belletra.Export.Access.MediaControlAPI.ExportVerkaufsdaten(VonDatum, BisDatum);
+      return Belletra.Export.MediaControlAPI.ExportVerkaufsdaten(VonDatum, BisDatum);
     }
 
     public bool Export_LgBuchVerkaufsdaten(System.DateTime VonDatum, System.DateTime BisDatum, bool manuellesSenden)
     {
-      return Belletra.Export.Access.LgBuchAPI.ExportVerkaufsdaten(VonDatum, BisDatum, manuellesSenden);
+      return Belletra.Export.LgBuchAPI.ExportVerkaufsdaten(VonDatum, BisDatum, manuellesSenden);
     }
 
     public bool Export_SpiegelBestellerVerkaufsdaten(System.DateTime VonDatum, System.DateTime BisDatum, bool manuellesSenden)
     {
-      return Belletra.Export.Access.SpiegelBestsellerAPI.ExportVerkaufsdaten(VonDatum, BisDatum, manuellesSenden);
+      return Belletra.Export.SpiegelBestsellerAPI.ExportVerkaufsdaten(VonDatum, BisDatum, manuellesSenden);
     }
 
   }

@@ -8,7 +8,7 @@ Imports Quatero.Basis.FormsCore
 ''' Adds designer verbs for the size presets and for picking the image.
 ''' </summary>
 <Designer(GetType(EvrovanButton.MyTypeDesigner))> _
-Public Class EvrovanButton
+Partial Public Class EvrovanButton
     Inherits Button
 
 

@@ -48,7 +48,7 @@ Public MustInherit Class SalesCollector
                     AND isnull(kv.ISBN,'') <> ''
                     ORDER BY kv.KassenNr, kv.BelegNr, kv.LfdNummer ASC",
                     UtilDate.DateToSQLFormat(VonDatum), UtilDate.DateToSQLFormat(BisDatum), CInt(Typ), CInt(Typ))
-        Return SQLConnect.GetData(SqlString, False)
+        Return SQLConnect.GetData(New SqlClient.SqlCommand(SqlString, SQLConnect.GetSqlCon), False)
     End Function
 
     Public Shared Function getRechnungsDaten(VonDatum As DateTime, BisDatum As DateTime, Typ As VerkaufsdatenGesendetAn) As DataTable
@@ -66,7 +66,7 @@ Public MustInherit Class SalesCollector
                     AND isnull(ke.ISBN,'') <> '' AND ke.VK1 <> 0 AND LEFT (ke.ISBN,1) <> 'A'
                     ORDER BY ke.KopfNummer, ke.LaufendeNummer ASC",
                     UtilDate.DateToSQLFormat(VonDatum), UtilDate.DateToSQLFormat(BisDatum), CInt(Typ), CInt(Typ))
-        Return SQLConnect.GetData(SqlString, False)
+        Return SQLConnect.GetData(New SqlClient.SqlCommand(SqlString, SQLConnect.GetSqlCon), False)
     End Function
 
     ''' <summary>
@@ -77,17 +77,17 @@ Public MustInherit Class SalesCollector
     Public Shared Sub AnlegenVerkaufGesendetAn(VonDatum As DateTime, BisDatum As DateTime, GesendetAn As VerkaufsdatenGesendetAn)
         Dim SqlString = String.Format("INSERT INTO VerkaufsdatenSendeHistorie (VonDatum, BisDatum, GesendetAn)
                VALUES('{0}','{1}', {2})", UtilDate.DateToSQLFormat(VonDatum), UtilDate.DateToSQLFormat(BisDatum), CInt(GesendetAn))
-        SQLConnect.RunSql(SqlString, True, True, 30)
+        SQLConnect.RunSql(SqlString)
 
         SqlString = String.Format("UPDATE Kassenbelege SET VerkaufsdatenGesendetAn = VerkaufsdatenGesendetAn + {0}
                       WHERE Datum >= '{1}' AND Datum <= '{2}'
                       AND (Kassenbelege.VerkaufsdatenGesendetAn & {3} = 0)", CInt(GesendetAn), UtilDate.DateToSQLFormat(VonDatum), UtilDate.DateToSQLFormat(BisDatum), CByte(GesendetAn))
-        SQLConnect.RunSql(SqlString, True, True, 30)
+        SQLConnect.RunSql(SqlString)
 
         SqlString = String.Format("UPDATE KleinteilKopf SET VerkaufsdatenGesendetAN = VerkaufsDatenGesendetAN + {0}
                          WHERE Erfassungsdatum >= '{1}' AND Erfassungsdatum <= '{2}'
                          AND (KleinteilKopf.VerkaufsdatenGesendetAn & {3} = 0)", CInt(GesendetAn), UtilDate.DateToSQLFormat(VonDatum), UtilDate.DateToSQLFormat(BisDatum), CByte(GesendetAn))
-        SQLConnect.RunSql(SqlString, True, True, 30)
+        SQLConnect.RunSql(SqlString)
     End Sub
 
 
@@ -97,7 +97,7 @@ Public MustInherit Class SalesCollector
     Public Shared Function Verkaufsdaten_GetVonDatum(Typ As VerkaufsdatenGesendetAn, DefaultVonDatum As Date, Optional MitMeldung As Boolean = False) As DateTime
         ' Looks only at history rows whose GesendetAn is exactly this single Typ value.
         Dim SqlString = String.Format("SELECT TOP 1 * FROM VerkaufsdatenSendeHistorie where GesendetAn={0} ORDER BY BisDatum DESC", CByte(Typ))
-        Dim dt = SQLConnect.GetData(SqlString, False)
+        Dim dt = SQLConnect.GetData(New SqlClient.SqlCommand(SqlString, SQLConnect.GetSqlCon), False)
         If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
             ' Example: last BisDatum 23:59:59 gives 00:00:00 of the next day. The result is the
             ' earlier of this and DefaultVonDatum, so a gap since the last send is pulled back in.
@@ -108,7 +108,7 @@ Public MustInherit Class SalesCollector
                 Return DefaultVonDatum
             End If
 
-            If MitMeldung Then EvrovanMsgBox.Show("Achtung: Es wurde festgestellt, dass zuletzt am " & dt.Rows(0).Item("BisDatum").ToString() & " Daten gesendet wurde. Das VonDatum wird auf den " & dtAktueller & " gesetzt", , "Abverkaufsdaten")
+            If MitMeldung Then EvrovanMsgBox.Show("Achtung: Es wurde festgestellt, dass zuletzt am " & dt.Rows(0).Item("BisDatum").ToString() & " Daten gesendet wurde. Das VonDatum wird auf den " & dtAktueller & " gesetzt", EvrovanMsgBoxStyle.ButtonOKOnly, "Abverkaufsdaten")
             Logging.Info(Logging.LibrasModul.Export, "Verkaufsdaten senden - " & Typ.ToString() & " - Es wurde festgestellt, dass zuletzt am " & dt.Rows(0).Item("BisDatum").ToString() & " Daten gesendet wurde. Das VonDatum wird auf den " & dtAktueller & " gesetzt")
             Return dtAktueller
         End If

@@ -35,7 +35,7 @@ Public Class SpiegelBestsellerAPI
         BestsellerListenHarenFTPPasswort = AES256Crypter.Entschlüsseln(VorgabeStr.GetVorgabewert("BestsellerListenHarenFTPPasswort"))
 
         If BestsellerListenHarenFTPServer = "" OrElse BestsellerListenHarenFTPBenutzer = "" OrElse BestsellerListenHarenFTPPasswort = "" Then
-            EvrovanMsgBox.Show($"Einstellungen für Spiegel Bestseller Export nicht sauber hinterlegt.{vbNewLine}Bitte Einstellungen prüfen!{vbNewLine & vbNewLine}Export wird abgebrochen",, "Spiegel Bestseller Export")
+            EvrovanMsgBox.Show($"Einstellungen für Spiegel Bestseller Export nicht sauber hinterlegt.{vbNewLine}Bitte Einstellungen prüfen!{vbNewLine & vbNewLine}Export wird abgebrochen", EvrovanMsgBoxStyle.ButtonOKOnly, "Spiegel Bestseller Export")
             Return False
         End If
 
@@ -46,7 +46,7 @@ Public Class SpiegelBestsellerAPI
         End If
         Logging.Info(Logging.LibrasModul.Export, $"Verkaufsdaten Spiegel bestseller werden gesammelt für Zeitraum {VonDatum.ToString()} bis {BisDatum.ToString()}")
 
-        Dim strExportFilepath As String = IO.Path.Combine(ProgPfad.DatenPfad, "Verkaufszahlen", "SpiegelBestseller")
+        Dim strExportFilepath As String = IO.Path.Combine(App.ProgPfad.DatenPfad, "Verkaufszahlen", "SpiegelBestseller")
         If Not IO.Directory.Exists(strExportFilepath) Then IO.Directory.CreateDirectory(strExportFilepath)
 
         ' The GUID fragment keeps file names distinct when two exports get the same timestamp

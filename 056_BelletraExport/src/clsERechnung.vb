@@ -181,7 +181,7 @@ Public Class clsERechnung
                 Dim NettoRabatt As Double = Netto
                 ' Divides the VAT out of the price: 108.00 with MwstSatz 0.20 gives 90.00. That
                 ' value becomes UnitPrice and the base of LineItemAmount.
-                Dim Brutto As Double = Math.Round(NettoRabatt / (1.0 + objElemente.MwstSatz), 2)
+                Dim Brutto As Double = Math.Round(CDbl(NettoRabatt / (1.0 + objElemente.MwstSatz)), 2)
 
                 writeStart("ListLineItem")
 
@@ -221,14 +221,14 @@ Public Class clsERechnung
             ' 200.00.
             If objKleinKopf.RechnungBetragMwst_16 > 0 Then
                 writeStart("VATItem")
-                writeEbInterface("TaxedAmount", Math.Round(objKleinKopf.RechnungBetragMwst_16 / (1.0 + objKleinKopf.MWSTVoll), 2).ToString.Replace(",", "."))
+                writeEbInterface("TaxedAmount", Math.Round(CDbl(objKleinKopf.RechnungBetragMwst_16 / (1.0 + objKleinKopf.MWSTVoll)), 2).ToString.Replace(",", "."))
                 writeEbInterface("VATRate", (objKleinKopf.MWSTVoll * 100).ToString.Replace(",", "."))
                 writeEbInterface("Amount", objKleinKopf.RechnungMwst_16.ToString.Replace(",", "."))
                 writeEnde("VATItem")
             End If
             If objKleinKopf.RechnungBetragMwst_7 > 0 Then
                 writeStart("VATItem")
-                writeEbInterface("TaxedAmount", Math.Round(objKleinKopf.RechnungBetragMwst_7 / (1.0 + objKleinKopf.MWSTHalb), 2).ToString.Replace(",", "."))
+                writeEbInterface("TaxedAmount", Math.Round(CDbl(objKleinKopf.RechnungBetragMwst_7 / (1.0 + objKleinKopf.MWSTHalb)), 2).ToString.Replace(",", "."))
                 writeEbInterface("VATRate", (objKleinKopf.MWSTHalb * 100).ToString.Replace(",", "."))
                 writeEbInterface("Amount", objKleinKopf.RechnungMwst_7.ToString.Replace(",", "."))
                 writeEnde("VATItem")

@@ -15,7 +15,7 @@ Public Class clsXML
     Public Sub XMLSerialize(Of t)(ByVal Obj As t, ByVal FileName As String)
         Try
             ' Create Xml Serializer 
-            Dim ser As XmlSerializer = New XmlSerializer(Obj.[GetType]())
+            Dim ser As Serialization.XmlSerializer = New Serialization.XmlSerializer(Obj.[GetType]())
             ' Create FileStream
             Dim writer As FileStream = New FileStream(FileName, FileMode.Create)
             ' Serialize *Obj*
@@ -40,7 +40,7 @@ Public Class clsXML
             Dim reader As StreamReader = New StreamReader(Path)
 
             ' XmlSerializer 
-            Dim ser As XmlSerializer = New XmlSerializer(objType)
+            Dim ser As Serialization.XmlSerializer = New Serialization.XmlSerializer(objType)
 
             ' Need to use Try clause in case there are serialization errors 
             Try

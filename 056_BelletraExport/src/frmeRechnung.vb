@@ -56,7 +56,7 @@ Public Class frmeRechnung
 
 
     Private Function eRechnungAbsenden() As Boolean
-        If EvrovanMsgBox.Show("Soll die eRechnung nun elektronisch an den Bund übertragen werden?", EvrovanMsgBoxStyle.OkCancel,
+        If EvrovanMsgBox.Show("Soll die eRechnung nun elektronisch an den Bund übertragen werden?", EvrovanMsgBoxStyle.ButtonYesNoCustum,
                             "eRechnung jetzt übertragen", "eRechnung nicht übertragen", "") Then
             Dim IW As USP_AT_WS.DeliveryType
             IW = getDeliverInvoice(txt_eRechnung.Text, lstRechnung)

@@ -1,0 +1,159 @@
+Imports Quatero.Basis.Vorgaben
+
+Namespace Global.Belletra.Basis.Variables
+    ''' <summary>
+    ''' Program-wide Belletra settings, read from the settings table (Vorgaben) under their own names
+    ''' on each use. Only the settings the Belletra parts call are here.
+    ''' </summary>
+    Public NotInheritable Class GlobalVar
+        Private Shared s_Registrierung As Registrierung
+
+        Private Sub New()
+        End Sub
+
+        ''' <summary>The licence as the program holds it.</summary>
+        Public Shared ReadOnly Property LiBraSRegistierung As Registrierung
+            Get
+                If s_Registrierung Is Nothing Then s_Registrierung = New Registrierung
+                Return s_Registrierung
+            End Get
+        End Property
+
+        ''' <summary>The data folder of the program (ProgPfad.DatenPfad).</summary>
+        Public Shared ReadOnly Property Datenpfad As String
+            Get
+                Return Quatero.Basis.App.ProgPfad.DatenPfad
+            End Get
+        End Property
+
+        ''' <summary>A test installation: nothing is sent to live services.</summary>
+        Public Shared ReadOnly Property Modus_KeineLiveDaten As Boolean
+            Get
+                Return VorgabeBool.GetVorgabewert("Modus_KeineLiveDaten", False)
+            End Get
+        End Property
+
+        Public Shared ReadOnly Property isEntwicklerPC As Boolean
+            Get
+                Return VorgabeBool.GetVorgabewert("isEntwicklerPC", False)
+            End Get
+        End Property
+
+        Public Shared ReadOnly Property KundeDefaultLand As String
+            Get
+                Return VorgabeStr.GetVorgabewert("KundeDefaultLand", "D")
+            End Get
+        End Property
+
+#Region "Bestandsexport"
+        Public Shared ReadOnly Property Artikel_BestandExport_BilderExportieren As Boolean
+            Get
+                Return VorgabeBool.GetVorgabewert("Artikel_BestandExport_BilderExportieren", False)
+            End Get
+        End Property
+        Public Shared ReadOnly Property Artikel_BestandExport_Server As String
+            Get
+                Return VorgabeStr.GetVorgabewert("Artikel_BestandExport_Server", "")
+            End Get
+        End Property
+        Public Shared ReadOnly Property Artikel_BestandExport_BilderPfad As String
+            Get
+                Return VorgabeStr.GetVorgabewert("Artikel_BestandExport_BilderPfad", "")
+            End Get
+        End Property
+        Public Shared ReadOnly Property Artikel_BestandExport_Benutzername As String
+            Get
+                Return VorgabeStr.GetVorgabewert("Artikel_BestandExport_Benutzername", "")
+            End Get
+        End Property
+        Public Shared ReadOnly Property Artikel_BestandExport_Passwort As String
+            Get
+                Return VorgabeStr.GetVorgabewert("Artikel_BestandExport_Passwort", "")
+            End Get
+        End Property
+        ''' <summary>An extra condition (SQL) for the articles of the stock export.</summary>
+        Public Shared ReadOnly Property Artikel_BestandExport_CustomFilter As String
+            Get
+                Return VorgabeStr.GetVorgabewert("Artikel_BestandExport_CustomFilter", "")
+            End Get
+        End Property
+#End Region
+
+#Region "Verkaufsdaten LgBuch"
+        Public Shared ReadOnly Property LgBuch_aktiv As Boolean
+            Get
+                Return VorgabeBool.GetVorgabewert("LgBuch_aktiv", False)
+            End Get
+        End Property
+        Public Shared ReadOnly Property LgBuch_LokalerPfad As String
+            Get
+                Return VorgabeStr.GetVorgabewert("LgBuch_LokalerPfad", "")
+            End Get
+        End Property
+        Public Shared ReadOnly Property LGBuch_DateiKürzel As String
+            Get
+                Return VorgabeStr.GetVorgabewert("LGBuch_DateiKürzel", "")
+            End Get
+        End Property
+        Public Shared ReadOnly Property LgBuch_Filialnummer As String
+            Get
+                Return VorgabeStr.GetVorgabewert("LgBuch_Filialnummer", "")
+            End Get
+        End Property
+        Public Shared ReadOnly Property LgBuch_Hostname As String
+            Get
+                Return VorgabeStr.GetVorgabewert("LgBuch_Hostname", "")
+            End Get
+        End Property
+        Public Shared ReadOnly Property LgBuch_OnlinePfad As String
+            Get
+                Return VorgabeStr.GetVorgabewert("LgBuch_OnlinePfad", "")
+            End Get
+        End Property
+        Public Shared ReadOnly Property LgBuch_Username As String
+            Get
+                Return VorgabeStr.GetVorgabewert("LgBuch_Username", "")
+            End Get
+        End Property
+        Public Shared ReadOnly Property LgBuch_Password As String
+            Get
+                Return VorgabeStr.GetVorgabewert("LgBuch_Password", "")
+            End Get
+        End Property
+#End Region
+
+#Region "Verkaufsdaten MediaControl"
+        Public Shared ReadOnly Property MediaControl_aktiv As Boolean
+            Get
+                Return VorgabeBool.GetVorgabewert("MediaControl_aktiv", False)
+            End Get
+        End Property
+        Public Shared ReadOnly Property MediaControl_Hostname As String
+            Get
+                Return VorgabeStr.GetVorgabewert("MediaControl_Hostname", "")
+            End Get
+        End Property
+        ''' <summary>The export file; [TS] and [SHOPID] in it are replaced.</summary>
+        Public Shared ReadOnly Property mediacontrol_LokalerDateiname As String
+            Get
+                Return VorgabeStr.GetVorgabewert("mediacontrol_LokalerDateiname", "")
+            End Get
+        End Property
+        Public Shared ReadOnly Property mediacontrol_ShopID As String
+            Get
+                Return VorgabeStr.GetVorgabewert("mediacontrol_ShopID", "")
+            End Get
+        End Property
+        Public Shared ReadOnly Property mediacontrol_Username As String
+            Get
+                Return VorgabeStr.GetVorgabewert("mediacontrol_Username", "")
+            End Get
+        End Property
+        Public Shared ReadOnly Property mediacontrol_Password As String
+            Get
+                Return VorgabeStr.GetVorgabewert("mediacontrol_Password", "")
+            End Get
+        End Property
+#End Region
+    End Class
+End Namespace

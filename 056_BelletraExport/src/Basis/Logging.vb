@@ -1,0 +1,37 @@
+Namespace Global.Belletra.Basis
+    ''' <summary>
+    ''' The Belletra program log: one line per entry with time, module, level and text, written to
+    ''' the trace listeners of the process (the host decides where they go).
+    ''' </summary>
+    Public Module Logging
+        Public Enum LibrasModul
+            Export = 25
+            KBL_Orderman = 26
+        End Enum
+
+        Private Sub Schreiben(Modul As LibrasModul, Stufe As String, Text As String, Optional ex As System.Exception = Nothing)
+            If ex IsNot Nothing Then Text &= " - " & ex.Message
+            Trace.WriteLine(Now.ToString("yyyy-MM-dd HH:mm:ss") & vbTab & Modul.ToString & vbTab & Stufe & vbTab & Text)
+        End Sub
+
+        Public Sub Anlegen(Text As String, Modul As LibrasModul)
+            Schreiben(Modul, "Eintrag", Text)
+        End Sub
+
+        Public Sub Info(Modul As LibrasModul, Text As String)
+            Schreiben(Modul, "Info", Text)
+        End Sub
+
+        Public Sub Alert(Modul As LibrasModul, Text As String, Optional ex As System.Exception = Nothing)
+            Schreiben(Modul, "Alert", Text, ex)
+        End Sub
+
+        Public Sub Warn(Modul As LibrasModul, ex As System.Exception)
+            Schreiben(Modul, "Warnung", "", ex)
+        End Sub
+
+        Public Sub Exception(Modul As LibrasModul, ex As System.Exception)
+            Schreiben(Modul, "Fehler", "", ex)
+        End Sub
+    End Module
+End Namespace
