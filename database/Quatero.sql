@@ -4725,3 +4725,128 @@ CREATE TABLE [dbo].[TmpRegieDrucktabelle] (
     CONSTRAINT [PK_TmpRegieDrucktabelle] PRIMARY KEY ([ProgID], [VorgangNr], [SortID])
 );
 GO
+
+-- Typed DataSets of 057 that 083 (the WPF base) reads and writes: cost types, units, text modules,
+-- the input schemas of the WPF screens (header, controls in tab order, hint texts, default values)
+-- and the print templates (FormStatus = form, FormNummer > 0 = template).
+IF OBJECT_ID('Kostenarten') IS NULL
+CREATE TABLE Kostenarten (
+    [KostArtID] int NOT NULL PRIMARY KEY,
+    [Bezeichnung] nvarchar(100) NULL)
+GO
+IF OBJECT_ID('MengenEinheiten') IS NULL
+CREATE TABLE MengenEinheiten (
+    [Nummer] int NOT NULL PRIMARY KEY,
+    [Bezeichnung] nvarchar(50) NULL)
+GO
+IF OBJECT_ID('TextBausteine') IS NULL
+CREATE TABLE TextBausteine (
+    [Nummer] int NOT NULL PRIMARY KEY,
+    [Bezeichnung] nvarchar(255) NULL, [Text] ntext NULL, [Kuerzel] nvarchar(50) NULL)
+GO
+IF OBJECT_ID('Auftrag_EingabeSchema_Kopf') IS NULL
+CREATE TABLE Auftrag_EingabeSchema_Kopf (
+    [Modul] int NOT NULL, [Ansicht] int NOT NULL,
+    [SchemaID] int NOT NULL PRIMARY KEY,
+    [Bezeichnung] varchar(255) NULL, [AlsDefaultSchema] bit NOT NULL DEFAULT (0))
+GO
+IF OBJECT_ID('Auftrag_EingabeSchema') IS NULL
+CREATE TABLE Auftrag_EingabeSchema (
+    [SchemaID] int NOT NULL, [ControlID] int NOT NULL, [TabIndex] int NULL,
+    PRIMARY KEY ([SchemaID], [ControlID]))
+GO
+IF OBJECT_ID('Auftrag_EingabeSchema_Hinweise') IS NULL
+CREATE TABLE Auftrag_EingabeSchema_Hinweise (
+    [SchemaID] int NOT NULL, [ControlID] int NOT NULL, [Hinweis] ntext NULL,
+    PRIMARY KEY ([SchemaID], [ControlID]))
+GO
+IF OBJECT_ID('Auftrag_EingabeSchema_Standardwerte') IS NULL
+CREATE TABLE Auftrag_EingabeSchema_Standardwerte (
+    [SchemaID] int NOT NULL, [ControlID] int NOT NULL, [Standardwert] ntext NULL,
+    PRIMARY KEY ([SchemaID], [ControlID]))
+GO
+IF OBJECT_ID('Auftrag_Formular_Neu') IS NULL
+CREATE TABLE Auftrag_Formular_Neu (
+    [FormNummer] int NOT NULL, [FormStatus] int NOT NULL, [Formatdatei] varchar(max) NULL,
+    [PDFArchivDatei] varchar(max) NULL, [Absender] varchar(max) NULL, [Kopftext] text NULL,
+    [ProjektText] varchar(max) NULL, [BauherrText] varchar(max) NULL,
+    [GewerkText] varchar(max) NULL, [AngebotNrText] varchar(max) NULL,
+    [ProjektNrText] varchar(max) NULL, [KundenNrText] varchar(max) NULL,
+    [SachbearbeiterText] varchar(max) NULL, [DatumText] varchar(max) NULL,
+    [ÜberschriftText] varchar(max) NULL, [BetreffText] text NULL, [Anschrift] varchar(max) NULL,
+    [BetreffTexte] varchar(max) NULL, [NettoBetragText] varchar(max) NULL,
+    [MwStText] varchar(max) NULL, [EndBetragText] varchar(max) NULL, [Übertrag] varchar(max) NULL,
+    [FussZeile1] varchar(max) NULL, [FussZeile2] varchar(max) NULL, [FussZeile3] varchar(max) NULL,
+    [KopfZeile1] varchar(max) NULL, [KopfZeile2] varchar(max) NULL, [KopfZeile3] varchar(max) NULL,
+    [AnzahlKopien] smallint NULL, [AllgemeinSchlussText] text NULL, [BerichtArt] smallint NULL,
+    [MEFont_Name] varchar(max) NULL, [MEFont_Size] smallint NULL, [MEFont_Bold] bit NULL,
+    [MEFont_Italic] bit NULL, [MEFont_Underline] bit NULL, [MEFont_Strikethrough] bit NULL,
+    [MEFont_Color] int NULL, [MengenEinheitFormat] varchar(max) NULL,
+    [FussZeile4] varchar(max) NULL, [FussZeile5] varchar(max) NULL, [FussZeile6] varchar(max) NULL,
+    [FussZeile7] varchar(max) NULL, [FussZeile8] varchar(max) NULL, [FussZeile9] varchar(max) NULL,
+    [FussZeile10] varchar(max) NULL, [KopfGrafik] varchar(max) NULL, [FussGrafik] varchar(max) NULL,
+    [DeckblattDatei] varchar(max) NULL, [VorlagenBez] nvarchar(max) NULL,
+    [PDFWeiterverarbeitung] smallint NULL, [PDFDateinameMailVersand] nvarchar(max) NULL,
+    [PDFMailBetreff] nvarchar(max) NULL, [PDFMailText] ntext NULL,
+    PRIMARY KEY ([FormNummer], [FormStatus]))
+GO
+
+-- Order tables of 022 (Quatero.Projektauftrag.Datenzugriff) that its TableAdapters written from
+-- the callers read and write: notes, extra position values, supplement links, print texts and
+-- the order's surcharge groups.
+IF OBJECT_ID('Auftrag_Bemerkung') IS NULL
+CREATE TABLE [dbo].[Auftrag_Bemerkung] (
+    [AuftragNr] VARCHAR(10) NOT NULL,
+    [AuftragStatus] INT NOT NULL,
+    [SonstKey] VARCHAR(10) NOT NULL,
+    [LfdNr] SMALLINT NOT NULL,
+    [Datum] DATETIME NULL,
+    [Bearbeiter] VARCHAR(30) NULL,
+    [Wiedervorlage] BIT NOT NULL,
+    [WiedervorlageDatum] DATETIME NULL,
+    [Erfasser] VARCHAR(MAX) NULL,
+    [Notiz] TEXT NULL,
+    CONSTRAINT [PK_Auftrag_Bemerkung] PRIMARY KEY ([AuftragNr], [AuftragStatus], [SonstKey], [LfdNr])
+);
+GO
+IF OBJECT_ID('Auftrag_Positionen_SonstDaten') IS NULL
+CREATE TABLE [dbo].[Auftrag_Positionen_SonstDaten] (
+    [AuftragNr] VARCHAR(10) NOT NULL,
+    [AuftragStatus] INT NOT NULL,
+    [SonstKey] VARCHAR(10) NOT NULL,
+    [LfdZaehler] INT NOT NULL,
+    [LfdNr] SMALLINT NOT NULL,
+    [WertID] INT NOT NULL,
+    [Wert] NVARCHAR(255) NULL,
+    CONSTRAINT [PK_Auftrag_Positionen_SonstDaten] PRIMARY KEY ([AuftragNr], [AuftragStatus], [SonstKey], [LfdZaehler], [WertID], [LfdNr])
+);
+GO
+IF OBJECT_ID('Auftrag_Positionen_Angebot_NT') IS NULL
+CREATE TABLE [dbo].[Auftrag_Positionen_Angebot_NT] (
+    [AuftragNr] VARCHAR(10) NOT NULL,
+    [LfdZaehler] INT NOT NULL,
+    [NachtragZuLfdZaehler] INT NOT NULL,
+    CONSTRAINT [PK_Auftrag_Positionen_Angebot_NT] PRIMARY KEY ([AuftragNr], [LfdZaehler], [NachtragZuLfdZaehler])
+);
+GO
+IF OBJECT_ID('Auftrag_Texte') IS NULL
+CREATE TABLE [dbo].[Auftrag_Texte] (
+    [AuftragNr] VARCHAR(10) NOT NULL,
+    [Status] INT NOT NULL,
+    [LfdNr] VARCHAR(10) NOT NULL,
+    [VText] TEXT NULL,
+    [SText] TEXT NULL,
+    [ZText] TEXT NULL,
+    CONSTRAINT [PK_Auftrag_Texte] PRIMARY KEY ([AuftragNr], [Status], [LfdNr])
+);
+GO
+IF OBJECT_ID('Auftrag_ZuschlagGruppen') IS NULL
+CREATE TABLE [dbo].[Auftrag_ZuschlagGruppen] (
+    [AuftragNr] VARCHAR(10) NOT NULL,
+    [Nummer] VARCHAR(255) NOT NULL,
+    [Bezeichnung] VARCHAR(MAX) NULL,
+    [Zuschlag] FLOAT NULL,
+    [DM/Min] FLOAT NULL,
+    CONSTRAINT [PK_Auftrag_ZuschlagGruppen] PRIMARY KEY ([AuftragNr], [Nummer])
+);
+GO

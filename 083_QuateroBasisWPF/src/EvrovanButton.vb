@@ -108,7 +108,7 @@ Public Class EvrovanButton
 				' The 20x20 box starts 20 units left of the inner border edge, e.g.
 				' BorderThickness.Left = 1 puts it at x = -19, mostly outside the button.
 				Dim rect As New Rect(BorderThickness.Left - 20, BorderThickness.Top, 20, 20)
-				Dim row As tblAuftrag_EingabeSchema.Auftrag_EingabeSchemaRow = EvrovanEingabeschema.Row(ControlID)
+				Dim row As tblAuftrag_EingabeSchema.Auftrag_EingabeSchemaRow = EvrovanEingabeschema.Item(ControlID)
 				Dim blnNeu As Boolean = False
 				' Rendering registers an unknown ControlID, so the first draw in edit mode
 				' already creates its schema row.
@@ -133,7 +133,7 @@ Public Class EvrovanButton
 
 	Private Sub EvrovanCheckBox_PreviewMouseDown(ByVal sender As Object, ByVal e As MouseButtonEventArgs) Handles MyBase.PreviewMouseDown
 		If EvrovanEingabeschema IsNot Nothing AndAlso ControlID <> "" AndAlso EvrovanEingabeschema.EditMode Then
-			Dim row As tblAuftrag_EingabeSchema.Auftrag_EingabeSchemaRow = EvrovanEingabeschema.Row(ControlID)
+			Dim row As tblAuftrag_EingabeSchema.Auftrag_EingabeSchemaRow = EvrovanEingabeschema.Item(ControlID)
 			If row IsNot Nothing Then
 				EvrovanEingabeschema.AddToTabIndexList(ControlID)
 				' EditMode is switched off and back on so that whatever reacts to its change

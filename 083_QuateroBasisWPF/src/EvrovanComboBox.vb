@@ -76,7 +76,7 @@ Public Class EvrovanComboBox
         DoubleClickCommandParameter = Nothing
     End Sub
 
-    Public Sub RemoveBackground() Implements IEvrovanEingabeschemaControl.RemoveBackground
+    Public Sub RemoveBackground()
         ' The guard keeps a second call from saving the already transparent values over the
         ' originals.
         If blnBackgroundEntfernt Then
@@ -95,7 +95,7 @@ Public Class EvrovanComboBox
         blnBackgroundEntfernt = True
     End Sub
 
-    Public Sub RestoreBackground() Implements IEvrovanEingabeschemaControl.RestoreBackground
+    Public Sub RestoreBackground()
         ' Restoring happens only after a removal, so the saved fields are never applied while
         ' still unset.
         If Not blnBackgroundEntfernt Then
@@ -139,7 +139,7 @@ Public Class EvrovanComboBox
         End Set
     End Property
 
-    Public Property SearchInFrame() As FrameworkElement Implements IEvrovanEingabeschemaControl.SearchInFrame
+    Public Property SearchInFrame() As FrameworkElement
         Get
             Return GetValue(EvrovanEingabeschemaMainFrameProperty)
         End Get
@@ -148,7 +148,7 @@ Public Class EvrovanComboBox
         End Set
     End Property
 
-    Public Property EvrovanEingabeschema() As clsEvrovanEingabeschema Implements IEvrovanEingabeschemaControl.EvrovanEingabeschema
+    Public Property EvrovanEingabeschema() As clsEvrovanEingabeschema
         Get
             Return GetValue(EvrovanEingabeschemaProperty)
         End Get
@@ -161,7 +161,7 @@ Public Class EvrovanComboBox
 
 #Region "Implements-Properties"
     Public Property ControlID As String Implements IEvrovanEingabeschemaControl.ControlID
-    Public Property DoubleClickCommandParameter As Object Implements IEvrovanEingabeschemaControl.DoubleClickCommandParameter
+    Public Property DoubleClickCommandParameter As Object
 
 #End Region
 
@@ -273,7 +273,7 @@ Public Class EvrovanComboBox
 #End Region
 
 #Region "Implements-Properties"
-    Public Property Dirty As Boolean Implements IEvrovanEingabeschemaControl.Dirty
+    Public Property Dirty As Boolean
 #End Region
 
 #Region "Event-Handling"

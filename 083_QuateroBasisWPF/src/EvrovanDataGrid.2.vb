@@ -26,7 +26,7 @@ Partial Public Class EvrovanDataGrid
 				Try
 					ScrollIntoView(SelectedItem, Nothing)
 				Catch ex As Exception
-					Diagnostics.Debug.Print("Fehler bei EvrovanDataGrid ScrollIntoView " & ex.Message)
+					System.Diagnostics.Debug.Print("Fehler bei EvrovanDataGrid ScrollIntoView " & ex.Message)
 					Try
 						' ScrollIntoView can fail while the layout is not ready. It is retried
 						' once through the dispatcher, after checking that the item is still

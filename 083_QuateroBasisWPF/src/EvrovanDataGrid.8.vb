@@ -167,7 +167,7 @@ Partial Public Class EvrovanDataGrid
         ''' The new ID is one above the highest ID already used for this column, and 0 for its first
         ''' filter. Example: existing IDs 0, 2, 1 give 3.
         ''' </summary>
-        Public Sub AddFilterString(_FilterColumn As String, _FilterString As String, _FilterTableColumn As String)
+        Public Sub AddFilterString(_FilterColumn As String, Optional _FilterString As String = "", Optional _FilterTableColumn As String = "")
             Dim filterID As Integer = 0
             For Each item As FilterStrings In Me
                 If item.FilterColumn.Equals(_FilterColumn) Then

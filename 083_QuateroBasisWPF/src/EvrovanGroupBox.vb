@@ -105,7 +105,7 @@ Public Class EvrovanGroupBox
     End Property
     Public Property ControlID As String Implements IEvrovanEingabeschemaControl.ControlID
 
-    Public Property EvrovanStatusBarStoryboard() As Storyboard Implements IEvrovanEingabeschemaControl.EvrovanStatusBarStoryboard
+    Public Property EvrovanStatusBarStoryboard() As Storyboard
         Get
             Return GetValue(EvrovanStatusBarStoryboardProperty)
         End Get
@@ -160,7 +160,7 @@ Public Class EvrovanGroupBox
         _RadioButtonsHandlerAdded = True 'Hilfsvariable damit der Handler nur einmal angemeldet wird!!
     End Sub
 
-    Public Property EvrovanStatusBarTextBlock() As TextBlock Implements IEvrovanEingabeschemaControl.EvrovanStatusBarTextBlock
+    Public Property EvrovanStatusBarTextBlock() As TextBlock
         Get
             Return CType(GetValue(EvrovanStatusBarTextBlockProperty), TextBlock)
         End Get
@@ -168,7 +168,7 @@ Public Class EvrovanGroupBox
             SetValue(EvrovanStatusBarTextBlockProperty, value)
         End Set
     End Property
-    Public Property EvrovanStatusBarTextBlockText() As String Implements IEvrovanEingabeschemaControl.EvrovanStatusBarTextBlockText
+    Public Property EvrovanStatusBarTextBlockText() As String
         Get
             Return CType(GetValue(EvrovanStatusBarTextBlockTextProperty), String)
         End Get
@@ -188,7 +188,7 @@ Public Class EvrovanGroupBox
     End Property
 
 #Region "Veränderungs Status"
-    Public Property Dirty As Boolean Implements IEvrovanEingabeschemaControl.Dirty
+    Public Property Dirty As Boolean
     Protected Overrides Sub OnPreviewKeyDown(e As KeyEventArgs)
         ' With an ID and a scheme, Tab, or Enter when enabled, moves focus along the scheme's tab
         ' order. Shift reverses the direction. The key is marked handled so WPF does not move

@@ -194,7 +194,7 @@ Public Class EvrovanTextBox
     End Set
   End Property
 
-  Property EvrovanDefaultBeiStringLeer As String Implements IEvrovanEingabeschemaControl.EvrovanDefaultBeiStringLeer
+  Property EvrovanDefaultBeiStringLeer As String
     Get
       Return _EvrovanDefaultBeiStringLeer
     End Get
@@ -493,7 +493,7 @@ Public Class EvrovanTextBox
 
 #End Region
 
-  Public Property Dirty As Boolean Implements IEvrovanEingabeschemaControl.Dirty
+  Public Property Dirty As Boolean
 
 
   Protected Overrides Sub OnPreviewKeyDown(ByVal e As System.Windows.Input.KeyEventArgs)

@@ -20,7 +20,7 @@ Public Class EvrovanUIValidationHelper
         Dim validationError As ValidationError = GetValidationError(control)
 
         If Not validationError Is Nothing Then
-            MsgBox("Eingabe kann nicht gespeichert werden!" & vbCrLf & vbCrLf & NZ(validationError.ErrorContent), MsgBoxStyle.Exclamation, "Hinweis")
+            MsgBox("Eingabe kann nicht gespeichert werden!" & vbCrLf & vbCrLf & UtilTypen.NZ(validationError.ErrorContent), MsgBoxStyle.Exclamation, "Hinweis")
             Return True
         End If
 
@@ -38,7 +38,7 @@ Public Class EvrovanUIValidationHelper
             sbMsg.AppendLine("")
             sbMsg.AppendLine("Ursachen:")
             For Each ve As ValidationError In validationErrors
-                sbMsg.AppendLine("-> " & NZ(ve.ErrorContent))
+                sbMsg.AppendLine("-> " & UtilTypen.NZ(ve.ErrorContent))
 
             Next
 

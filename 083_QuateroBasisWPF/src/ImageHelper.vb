@@ -75,7 +75,7 @@ Public Class ImageHelper
     ''' <remarks>Grundlage: http://www.vbforums.com/showthread.php?263173-Jpeg-Compression-and-Quality-Setting</remarks>
     Public Shared Function ImageCompression(_Bild As Byte(), _Stufe As Long) As Byte()
         Dim CompressedImage As Byte() = Nothing
-        Dim oimage As Drawing.Image = ByteArrayToImage(_Bild)
+        Dim oimage As System.Drawing.Image = ByteArrayToImage(_Bild)
 
         Dim bitmap As New Bitmap(oimage)
         Dim myEncoderParams As New EncoderParameters(1)
@@ -98,10 +98,10 @@ Public Class ImageHelper
     ''' <param name="_Bild"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Shared Function ByteArrayToImage(_Bild As Byte()) As Drawing.Image
+    Public Shared Function ByteArrayToImage(_Bild As Byte()) As System.Drawing.Image
         'https://www.aspsnippets.com/questions/134042/Save-Load-and-Convert-Image-using-byte-array-in-Visual-Basic/
         Using mstream As New MemoryStream(_Bild)
-            Return Drawing.Image.FromStream(mstream)
+            Return System.Drawing.Image.FromStream(mstream)
         End Using
     End Function
 

@@ -665,7 +665,7 @@ Public Class MsgBoxModel
     Friend Function GetNextId() As Integer
         Dim dt As DataTable = SqlConnect.GetData("SELECT MAX(ID) As NeueId FROM System_Dialog_Antworten")
         If dt.Rows.Count > 0 Then
-            Dim str As String = NZ(dt.Rows(0)("NeueId"), 0) + 1
+            Dim str As String = UtilTypen.NZ(dt.Rows(0)("NeueId"), 0) + 1
             Return str
         Else
             Return 1
@@ -686,7 +686,7 @@ Public Class MsgBoxModel
         Dim da As SqlDataAdapter = New SqlDataAdapter(cmd)
         da.Fill(dt)
         If dt.Rows.Count > 0 Then
-            Return NZ(dt.Rows(0)("ID"), -1)
+            Return UtilTypen.NZ(dt.Rows(0)("ID"), -1)
         Else
             Return -1
         End If
@@ -714,9 +714,9 @@ Public Class MsgBoxModel
     Friend Function GetAntwort(Id As Integer) As Integer
         Dim dt As DataTable = SqlConnect.GetData("SELECT MeldungNichtMehrZeigen, DefaultAuswahl FROM  System_Dialog_Antworten WHERE ID=" & Id)
         If dt.Rows.Count > 0 Then
-            If NZ(dt.Rows(0)("MeldungNichtMehrZeigen"), False) Then
+            If UtilTypen.NZ(dt.Rows(0)("MeldungNichtMehrZeigen"), False) Then
                 ' Antwort zurückgeben
-                Return NZ(dt.Rows(0)("DefaultAuswahl"), ButtonCommand1)
+                Return UtilTypen.NZ(dt.Rows(0)("DefaultAuswahl"), ButtonCommand1)
             Else
                 ' Nicht zeigen
                 Return -1

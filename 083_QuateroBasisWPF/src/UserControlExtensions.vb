@@ -7,6 +7,7 @@ Imports Quatero.Basis
 
 Module UserControlExtensions
     <System.Diagnostics.CodeAnalysis.SuppressMessage("Microsoft.Usage", "CA2201:DoNotRaiseReservedExceptionTypes")> _
+    <System.Runtime.CompilerServices.Extension>
     Public Sub LoadViewFromUri(ByVal userControl As UserControl, ByVal baseUri As String)
         Try
             ' An absolute URI throws here, and the exception ends in the catch below.

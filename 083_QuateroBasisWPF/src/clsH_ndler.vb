@@ -14,8 +14,8 @@ Public Class clsHändler
     ''' </summary>
     Public Function GetCollection_ComboBox() As Collection
         Dim colResult As New Collection
-        Dim da As New tblHändlerTableAdapters.HändlerTableAdapter
-        Dim dt As tblHändler.HändlerDataTable = da.GetData_MitSortierung
+        Dim da As New tblHaendlerTableAdapters.HändlerTableAdapter
+        Dim dt As tblHaendler.HändlerDataTable = da.GetData_MitSortierung
         Dim Eintrag As clsHändler_Combo_Strukt
         colResult.Clear()
         '---------------------------
@@ -26,7 +26,7 @@ Public Class clsHändler
         Eintrag.Nummer = "*"
         colResult.Add(Eintrag)
 
-        For Each R As tblHändler.HändlerRow In dt.Rows
+        For Each R As tblHaendler.HändlerRow In dt.Rows
             Eintrag = New clsHändler_Combo_Strukt
             Eintrag.Name = R.Name
             Eintrag.Nummer = R.Nummer

@@ -38,14 +38,14 @@ Public Class clsVariablenParentChild
     ''' Overridable so a subclass can supply its own node type for every node, Root included.
     ''' </summary>
     Public Overridable Function CreateNode(Name As String, AnzeigeText As String, PlatzhalterFuertext As String, Wert As String, FürTextWählbar As Boolean, FürDateinameErzeugung As Boolean) As clsVariableChildrenNode
-        Return New clsVariableChildrenNode(Name, AnzeigeText, Wert, FürTextWählbar, FürDateinameErzeugung)
+        Return New clsVariableChildrenNode(Name, AnzeigeText, PlatzhalterFuertext, Wert, FürTextWählbar, FürDateinameErzeugung)
     End Function
 
     ''' <summary>
     ''' Clears the tree below Root, then adds the date and time placeholders, each selectable and
     ''' usable in file names.
     ''' </summary>
-    Public Sub InitVariablen()
+    Public Sub InitVariablen() Implements IVariablenÜbergabe.InitVariablen
 
         Root.Children.Clear()
 
@@ -170,7 +170,7 @@ Public Class clsVariablenParentChild
     ''' <summary>
     ''' Unknown names and intermediate nodes are silently ignored.
     ''' </summary>
-    Public Sub SetHilfetext(Varname As String, Hilfetext As String)
+    Public Sub SetHilfetext(Varname As String, Hilfetext As String) Implements IVariablenÜbergabe.SetHilfetext
         If objNodesByName.ContainsKey(Varname) Then
             Dim n As clsVariableChildrenNode = Nothing
             If objNodesByName.TryGetValue(Varname, n) Then

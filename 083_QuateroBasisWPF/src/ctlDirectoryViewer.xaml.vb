@@ -423,9 +423,9 @@ Partial Public Class ctlDirectoryViewer
                 Dim objA As Object = EvrovanWpfMsgBox.Show(System.Enum.GetName(GetType(RegistrySection), Me.evrovanRegistrySection), Me.evrovanRegistryKey, "Die gewählte Datei befindet sich auf dem gleichen Laufwerk!" & vbNewLine &
                                             "Sie können eine Kopie oder eine Verknüpfung zu der Datei erstellen!", "Datei kopieren", "Kopieren", "Verknüpfung erstellen", "Abbruch", Nothing, "", Nothing, Nothing,
                                                         CType(IIf(Me.evrovanRegistryKey <> "", EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.AlleMöglichkeiten, EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.KeineSpeichermöglichkeit), EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen))
-                If objA = Quatero.Basis.Forms.EvrovanMsgBoxResult.Yes Then
+                If objA = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
 
-                ElseIf objA = Quatero.Basis.Forms.EvrovanMsgBoxResult.No Then
+                ElseIf objA = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanNo Then
                     blnVerknüpfung = True
                 Else
                     Exit Sub

@@ -274,7 +274,7 @@ Public Class ctlEvrovanSlider
             ' 0.97.
             dblValue -= 0.01
             Me.Dispatcher.Invoke(deleg, New Object() {dblValue})
-            Threading.Thread.Sleep(100)
+            System.Threading.Thread.Sleep(100)
         Loop
 
     End Sub
@@ -289,7 +289,7 @@ Public Class ctlEvrovanSlider
             ' Same as the minus loop: plus 0.01 every 100 ms while _btnDownPlus stays True.
             dblValue += 0.01
             Me.Dispatcher.Invoke(deleg, New Object() {dblValue})
-            Threading.Thread.Sleep(100)
+            System.Threading.Thread.Sleep(100)
         Loop
 
     End Sub

@@ -30,6 +30,14 @@ Partial Public Class frmRegistrierungWartenFenster
     Me.DialogResult = False
   End Sub
 
+  ''' <summary>
+  ''' The button with the reason continues as Weiterarbeiten does, and only once the waiting time
+  ''' is over: the wait stays in force.
+  ''' </summary>
+  Private Sub ButtonWeiterarbeitenExtrem_Click(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs)
+    If ButtonWeiterarbeiten.IsEnabled Then ButtonWeiterarbeiten_Click(sender, e)
+  End Sub
+
   Private Sub ButtonWeiterarbeiten_Click(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs) Handles ButtonWeiterarbeiten.Click
     Me.DialogResult = True
     Me.Close()
