@@ -7,7 +7,6 @@ Imports LiBraS.Artikel.Datenzugriff.tblArtikel_Bratavan_ShopBest_ELSTableAdapter
 Imports LiBraS.Artikel.Datenzugriff.tblArtikel_Bratavan_WebBest_INTableAdapters
 Imports LiBraS.Artikel.Datenzugriff.tblArtikel_VBZ_WebBest_INTableAdapters
 Imports Quatero.Basis
-Imports Quatero.Basis
 Imports Belletra.Basis.Variables
 
 

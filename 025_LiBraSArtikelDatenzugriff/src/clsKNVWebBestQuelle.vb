@@ -11,7 +11,7 @@ Public Class clsKNVWebBestQuelle
     Dim objDTKopf As tblWebBest_Kopf.WebBest_KopfDataTable
     Dim objDTAdr As tblWebBest_Adresse.WebBest_AdresseDataTable
     Dim objDTDetails As tblWebBest_Details.WebBest_DetailsDataTable
-    Dim objDTDetailsSonstDaten As tblWebBest_Details_SonstDaten.WebBest_Details_SonstDatenDataTable
+    Dim objDTDetailsSonstDaten As WebBest.WebBest_Details_SonstDatenDataTable
 
 
     ''' <summary>

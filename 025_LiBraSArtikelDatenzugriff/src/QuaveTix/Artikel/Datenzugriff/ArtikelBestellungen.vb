@@ -1,14 +1,14 @@
 Option Compare Text
 
 Imports LiBraS.Artikel.Datenzugriff
-Imports QuaveTix.Artikel.Datenzugriff.tblAdressen
-Imports QuaveTix.Artikel.Datenzugriff.tblArtikel
+Imports LiBraS.Artikel.Datenzugriff.tblAdressen
+Imports LiBraS.Artikel.Datenzugriff.tblArtikel
 
 Imports Quatero.Basis.Datentypen.UtilString
 Imports Belletra.Basis.Variables.GlobalVar
 
 
-Namespace Global.QuaveTix.Artikel.Datenzugriff
+Namespace Global.LiBraS.Artikel.Datenzugriff
 Public Class ArtikelBestellungen
 
     ''' <summary>

@@ -6,7 +6,7 @@ Imports Quatero.Basis.Datenbank
 Imports Quatero.Basis
 
 
-Namespace Global.QuaveTix.Artikel.Datenzugriff
+Namespace Global.LiBraS.Artikel.Datenzugriff
 Public Class DBDaten
     Public Shared Property AppDaten As New DBDaten
 

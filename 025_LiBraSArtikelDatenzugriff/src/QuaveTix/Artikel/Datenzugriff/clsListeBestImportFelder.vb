@@ -1,7 +1,7 @@
 Imports LiBraS.Artikel.Datenzugriff
 Imports System.Collections.ObjectModel
 
-Namespace Global.QuaveTix.Artikel.Datenzugriff
+Namespace Global.LiBraS.Artikel.Datenzugriff
 ''' <summary>
 ''' List of the target fields a spreadsheet column can be assigned to in the quick goods receipt
 ''' import, ordered by label for display.

@@ -1,7 +1,7 @@
 Option Compare Text
 
 Imports LiBraS.Artikel.Datenzugriff
-Namespace Global.QuaveTix.Artikel.Datenzugriff
+Namespace Global.LiBraS.Artikel.Datenzugriff
 ''' <summary>
 ''' Unbalanced binary search tree. Keys inserted already in order form a single chain, so the
 ''' recursive walks and searches then go as many levels deep as there are nodes.

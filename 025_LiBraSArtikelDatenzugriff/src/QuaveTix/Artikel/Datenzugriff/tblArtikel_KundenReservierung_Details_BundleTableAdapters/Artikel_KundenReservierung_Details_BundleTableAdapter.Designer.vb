@@ -1,5 +1,5 @@
 Imports LiBraS.Artikel.Datenzugriff
-Namespace Global.QuaveTix.Artikel.Datenzugriff.tblArtikel_KundenReservierung_Details_BundleTableAdapters
+Namespace Global.LiBraS.Artikel.Datenzugriff.tblArtikel_KundenReservierung_Details_BundleTableAdapters
     
     '''<summary>
     '''Represents the connection and commands used to retrieve and save data.
