@@ -4850,3 +4850,37 @@ CREATE TABLE [dbo].[Auftrag_ZuschlagGruppen] (
     CONSTRAINT [PK_Auftrag_ZuschlagGruppen] PRIMARY KEY ([AuftragNr], [Nummer])
 );
 GO
+
+-- Web services (076_QuateroService): notices of the web-service manager and which were read
+-- (WebserviceManagerProvider, WebserviceMeldung), the modules the registration service granted
+-- (RegServiceProvider, RegistrierungOnline), and the delivery time slots of online orders
+-- (ServiceProvider, KT_ABA_ZEITRAUM).
+CREATE TABLE System_WebserviceMeldungen (
+    [ID] INT NOT NULL PRIMARY KEY,
+    [AnlageDatum] DATETIME NULL,
+    [MeldeNummer] INT NULL,
+    [Meldung] NVARCHAR(MAX) NULL,
+    [MeldungHtml] NVARCHAR(MAX) NULL,
+    [ServerNrVon] INT NULL,
+    [ServerNrNach] INT NULL,
+    [ServerDienst] NVARCHAR(100) NULL,
+    [Aktiv] BIT NULL
+);
+GO
+CREATE TABLE System_WebserviceMeldungenGelesen (
+    [ID] INT NOT NULL PRIMARY KEY,
+    [Gelesen] BIT NULL
+);
+GO
+CREATE TABLE System_Module (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ModulInformation] NVARCHAR(MAX) NULL
+);
+GO
+CREATE TABLE KT_ABA_ZEITRAUM (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Von] DATETIME NULL,
+    [Bis] DATETIME NULL,
+    [Beschreibung] NVARCHAR(50) NULL
+);
+GO

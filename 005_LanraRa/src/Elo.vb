@@ -83,13 +83,13 @@ Module Elo
     ''' </summary>
 	Public Function ELO_Init(ByVal intType As TypeELO_Init) As Boolean
 		On Error GoTo err_
-        ' The program is started only when Funktionen.TaskRun does not find it. WScript.Shell.Run
+        ' The program is started only when ELOFunktionen.TaskRun does not find it. WScript.Shell.Run
         ' returns without waiting for the program. The one-second pause is the only delay before
         ' the automation object is created.
-        If Not (Funktionen.TaskRun("Elo32")) Then
+        If Not (ELOFunktionen.TaskRun("Elo32")) Then
             Dim objSync As Object = CreateObject("WScript.Shell")
             objSync.Run("ELO32.EXE") 'Programmstart
-            Funktionen.SecondsWait(1)
+            ELOFunktionen.SecondsWait(1)
         End If
 
 		' For a value outside the enum, objELO is not replaced. On a first call it is still
@@ -160,7 +160,7 @@ err_:
 		' its cause. The first result of 0 or more ends the loop, and retValue keeps the last
 		' result.
 		Do
-            Funktionen.SecondsWait(1)
+            ELOFunktionen.SecondsWait(1)
             System.Windows.Forms.Application.DoEvents()
             retValue = objELO.Login(strUser, strPW, strArc)
 			If retValue >= 0 Then

@@ -10,7 +10,7 @@ Module Struct
     Public Const c_strMaskNameAlleBelege As String = "Freie Eingabe"
 
     Private strStruct As String()
-    Private objDialog As frmStructDialog
+    Private objDialog As Quatero.Elo.StructDialog
 
     Public Function AktStrukturInArray() As Boolean
         On Error GoTo runerr
@@ -73,7 +73,7 @@ runerr:
         If Len(strJahr) <= 0 Then strJahr = Format(Now(), "yyyy")
         WriteInLogFile("Jahr=" & strJahr, TypeFunction.Log)
 
-        objDialog = New frmStructDialog
+        objDialog = New Quatero.Elo.StructDialog
         objDialog.Show()
 
         ' 16 paths times 30 registers gives 480 folders per year. Example: Jahr, Debitoren,

@@ -105,11 +105,11 @@ Public Class ArchivProvider
         Debitor.DokumentTypNummer = DokumentTypNummer
         Debitor.DokumentNameÜberTypNummer = DokumentNameÜberTypNummer
 
-        Debitor.AdrKunde = New Adresse(KdNr, AdrGruppe.Debitor)
+        Debitor.AdrKunde = New Adresse(KdNr, AdrGruppe.Kunde)
         Debitor.AdrKunde.Nachlesen()
 
         If KdBauNr > 0 Then
-            Debitor.AdrBaustelle = New Adresse(KdBauNr, AdrGruppe.Debitor)
+            Debitor.AdrBaustelle = New Adresse(KdBauNr, AdrGruppe.Kunde)
             Debitor.AdrBaustelle.Nachlesen()
         End If
 
@@ -219,16 +219,16 @@ Public Class ArchivProvider
         Kreditor.ValutaDatum = Datum
         Kreditor.DokumentTyp = CType(DokumentTyp, StrukturBase.KreditorDokumentenTyp)
         Kreditor.DokumentTypNummer = DokumentTypNummer
-        Kreditor.AdrLieferant = New Adresse(LiefNr, AdrGruppe.Debitor)
+        Kreditor.AdrLieferant = New Adresse(LiefNr, AdrGruppe.Kunde)
         Kreditor.AdrLieferant.Nachlesen()
 
         If RefKdNr > 0 Then
-            Kreditor.AdrRefKunde = New Adresse(RefKdNr, AdrGruppe.Debitor)
+            Kreditor.AdrRefKunde = New Adresse(RefKdNr, AdrGruppe.Kunde)
             Kreditor.AdrRefKunde.Nachlesen()
         End If
 
         If RefKdNrBaustelle > 0 Then
-            Kreditor.AdrRefKundeBaustelle = New Adresse(RefKdNrBaustelle, AdrGruppe.Debitor)
+            Kreditor.AdrRefKundeBaustelle = New Adresse(RefKdNrBaustelle, AdrGruppe.Kunde)
             Kreditor.AdrRefKundeBaustelle.Nachlesen()
         End If
 
@@ -473,7 +473,7 @@ Public Class ArchivProvider
             ' v522 and later get "docbox/docs/main.xhtml?archive#42" appended. Older versions get
             ' "docbox/docs/archive.xhtml#42". A folder ID of 0 or less opens the page without an
             ' anchor.
-            If _DocboxVersion >= DocboxConfig.DocboxVersion.v522 Then
+            If _DocboxVersion >= DocboxConfig.DocboxVersion.Version522 Then
                 newUrl &= ARCHIV_URL_AB_V522
                 If _ArchivOrdnerID > 0 Then
                     newUrl &= "?archive#" & _ArchivOrdnerID

@@ -172,7 +172,7 @@ Public Class DocboxConfig
     'Default value is <local Path\Eingangsfach\>
     Public Shared Function GetEingangsfachLokalerPfadDefaultValue() As String
         ' The result always ends in "Eingangsfach\", so a file name can be appended directly.
-        Return BackslashAnhängen(ProgPfad.LokalerPfad) & "Eingangsfach\"
+        Return BackslashAnhängen(App.ProgPfad.LokalerPfad) & "Eingangsfach\"
     End Function
 
     Private Shared ReadOnly Property EingangsfachlLokalerPfad As String
@@ -185,7 +185,7 @@ Public Class DocboxConfig
 
     'Default value is <globaler Pfad\Eingangsfach\>
     Public Shared Function GetEingangsfachGlobalerPfadDefaultValue() As String
-        Return BackslashAnhängen(ProgPfad.DatenPfad) & "Eingangsfach\"
+        Return BackslashAnhängen(App.ProgPfad.DatenPfad) & "Eingangsfach\"
     End Function
 
     Private Shared ReadOnly Property EingangsfachGlobalerPfad As String

@@ -156,14 +156,14 @@ Partial Class DocboxVorgaben
         Me.txtLogsPfad.VorgabeInfoText = "Geben Sie hier den Netzwerkpfad zum freigegebnen ""logs"" Docbox Pfad an."
         Me.txtLogsPfad.VorgabeKey = "Docbox_LogsPfad"
         Me.txtLogsPfad.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.txtLogsPfad.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.AnWerksArbeitsplatz
+        Me.txtLogsPfad.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'btnAuswahlLogsPfad
         '
         Me.btnAuswahlLogsPfad.Location = New System.Drawing.Point(484, 68)
         Me.btnAuswahlLogsPfad.Name = "btnAuswahlLogsPfad"
         Me.btnAuswahlLogsPfad.Size = New System.Drawing.Size(26, 24)
-        Me.btnAuswahlLogsPfad.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnAuswahlLogsPfad.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAuswahlLogsPfad.EvrovanClickOnEnter = false
         Me.btnAuswahlLogsPfad.EvrovanImageKey = Nothing
         Me.btnAuswahlLogsPfad.TabIndex = 76
@@ -195,7 +195,7 @@ Partial Class DocboxVorgaben
             "sollen."
         Me.txtMandant.VorgabeKey = "Docbox_Mandant"
         Me.txtMandant.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.txtMandant.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.AnWerksArbeitsplatz
+        Me.txtMandant.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanLabel13
         '
@@ -217,13 +217,13 @@ Partial Class DocboxVorgaben
         Me.cmbDocboxVersion.Size = New System.Drawing.Size(106, 21)
         Me.cmbDocboxVersion.TabIndex = 72
         Me.cmbDocboxVersion.Tag = "DocboxArchivierung"
-        Me.cmbDocboxVersion.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.TextValue
+        Me.cmbDocboxVersion.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.cmbDocboxVersion.VorgabeDefaultValue = "640"
         Me.cmbDocboxVersion.VorgabeInfoText = "Stellen Sie hier die Version Ihrer Docbox Installation ein. Hinweis ab Version 4"& _ 
             ".5.1 muss die Version eingetragen werden!"
         Me.cmbDocboxVersion.VorgabeKey = "Docbox_Version"
         Me.cmbDocboxVersion.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.cmbDocboxVersion.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.AnWerksArbeitsplatz
+        Me.cmbDocboxVersion.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanLabel12
         '
@@ -241,7 +241,7 @@ Partial Class DocboxVorgaben
         Me.btnOrderIDHelp.Location = New System.Drawing.Point(213, 120)
         Me.btnOrderIDHelp.Name = "btnOrderIDHelp"
         Me.btnOrderIDHelp.Size = New System.Drawing.Size(26, 24)
-        Me.btnOrderIDHelp.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnOrderIDHelp.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnOrderIDHelp.EvrovanClickOnEnter = false
         Me.btnOrderIDHelp.EvrovanImageKey = "Hilfe"
         Me.btnOrderIDHelp.TabIndex = 70
@@ -261,7 +261,7 @@ Partial Class DocboxVorgaben
             "m Archiv suchen möchten."
         Me.VorgabeTextBox2.VorgabeKey = "Docbox_ArchivOrdnerID"
         Me.VorgabeTextBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.VorgabeTextBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.AnWerksArbeitsplatz
+        Me.VorgabeTextBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanLabel9
         '
@@ -286,7 +286,7 @@ Partial Class DocboxVorgaben
         Me.txtArchivName.VorgabeInfoText = "Geben Sie hier den Archiv-Stamm Namen ein."
         Me.txtArchivName.VorgabeKey = "Docbox_ArchivName"
         Me.txtArchivName.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.txtArchivName.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.AnWerksArbeitsplatz
+        Me.txtArchivName.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanLabel4
         '
@@ -324,7 +324,7 @@ Partial Class DocboxVorgaben
         Me.txtDocboxPortalUrl.VorgabeInfoText = "Geben Sie hier die Url zum Docbox Portal ein."
         Me.txtDocboxPortalUrl.VorgabeKey = "Docbox_PortalUrl"
         Me.txtDocboxPortalUrl.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.txtDocboxPortalUrl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.AnWerksArbeitsplatz
+        Me.txtDocboxPortalUrl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanLabel2
         '
@@ -350,14 +350,14 @@ Partial Class DocboxVorgaben
             ""
         Me.txtAutoArchivePfad.VorgabeKey = "Docbox_AutoArchivePfad"
         Me.txtAutoArchivePfad.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.txtAutoArchivePfad.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.AnWerksArbeitsplatz
+        Me.txtAutoArchivePfad.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'btnAuswahlAutoArchivePfad
         '
         Me.btnAuswahlAutoArchivePfad.Location = New System.Drawing.Point(484, 42)
         Me.btnAuswahlAutoArchivePfad.Name = "btnAuswahlAutoArchivePfad"
         Me.btnAuswahlAutoArchivePfad.Size = New System.Drawing.Size(26, 24)
-        Me.btnAuswahlAutoArchivePfad.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnAuswahlAutoArchivePfad.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAuswahlAutoArchivePfad.EvrovanClickOnEnter = false
         Me.btnAuswahlAutoArchivePfad.EvrovanImageKey = Nothing
         Me.btnAuswahlAutoArchivePfad.TabIndex = 2
@@ -388,7 +388,7 @@ Partial Class DocboxVorgaben
         Me.chkDocboxAktiv.VorgabeInfoText = "Bei Aktivierung wird im ganzem Programm die Docbox Archivierung verwendet."
         Me.chkDocboxAktiv.VorgabeKey = "Docbox_Aktiv"
         Me.chkDocboxAktiv.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.chkDocboxAktiv.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.AnWerksArbeitsplatzArchiv
+        Me.chkDocboxAktiv.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'EvrovanLabel3
         '
@@ -435,7 +435,7 @@ Partial Class DocboxVorgaben
             "viert Meldung oder ggf. Fehlermeldung ausgegeben wird."
         Me.chkAufDocboxBestätigungWarten.VorgabeKey = "Docbox_AufBestätigungWarten"
         Me.chkAufDocboxBestätigungWarten.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.chkAufDocboxBestätigungWarten.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.AnWerksArbeitsplatzArchiv
+        Me.chkAufDocboxBestätigungWarten.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'EvrovanLabel14
         '
@@ -462,7 +462,7 @@ Partial Class DocboxVorgaben
             "geben."
         Me.VorgabeCheckBox1.VorgabeKey = "Docbox_ArchiviertMeldung"
         Me.VorgabeCheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.AnWerksArbeitsplatzArchiv
+        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'EvrovanLabel8
         '
@@ -492,7 +492,7 @@ Partial Class DocboxVorgaben
         Me.VorgabeRadGroup1.VorgabeKey = "bytConfig"
         Me.VorgabeRadGroup1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
         Me.VorgabeRadGroup1.VorgabeSelectedValue = -1
-        Me.VorgabeRadGroup1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.AnWerksArbeitsplatzArchiv
+        Me.VorgabeRadGroup1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'EvrovanRadioButton5
         '
@@ -543,7 +543,7 @@ Partial Class DocboxVorgaben
             "n. 0=Administrator"
         Me.VorgabeTextBox1.VorgabeKey = "Docbox_BenutzerID"
         Me.VorgabeTextBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.VorgabeTextBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.AnWerksArbeitsplatzArchiv
+        Me.VorgabeTextBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'EvrovanLabel6
         '
@@ -604,7 +604,7 @@ Partial Class DocboxVorgaben
         Me.grpRegisterBestimmen.VorgabeKey = "Docbox_RegisterAblage"
         Me.grpRegisterBestimmen.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
         Me.grpRegisterBestimmen.VorgabeSelectedValue = -1
-        Me.grpRegisterBestimmen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.AnWerksArbeitsplatz
+        Me.grpRegisterBestimmen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanRadioButton3
         '
@@ -685,7 +685,7 @@ Partial Class DocboxVorgaben
             "ocbox Dokumentenbeschriftung geschrieben. "
         Me.VorgabeCheckBox2.VorgabeKey = "Docbox_DateinameImDokumentenname"
         Me.VorgabeCheckBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.AnWerksArbeitsplatz
+        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanLabel16
         '
@@ -723,7 +723,7 @@ Partial Class DocboxVorgaben
         Me.GrpEingangsfachPfadOption.VorgabeKey = "Docbox_EingangsfachPfadOption"
         Me.GrpEingangsfachPfadOption.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
         Me.GrpEingangsfachPfadOption.VorgabeSelectedValue = -1
-        Me.GrpEingangsfachPfadOption.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.AnWerksArbeitsplatz
+        Me.GrpEingangsfachPfadOption.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'txtLokalerEingangsfachPfad
         '
@@ -737,14 +737,14 @@ Partial Class DocboxVorgaben
         Me.txtLokalerEingangsfachPfad.VorgabeInfoText = "Geben Sie hier das lokale Eingangsfach Verzeichnis an."
         Me.txtLokalerEingangsfachPfad.VorgabeKey = "Docbox_EingangsfachPfadLokal"
         Me.txtLokalerEingangsfachPfad.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.txtLokalerEingangsfachPfad.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.AnWerksArbeitsplatzArchiv
+        Me.txtLokalerEingangsfachPfad.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'btnEingangsfachPfadLokalAuswahl
         '
         Me.btnEingangsfachPfadLokalAuswahl.Location = New System.Drawing.Point(475, 105)
         Me.btnEingangsfachPfadLokalAuswahl.Name = "btnEingangsfachPfadLokalAuswahl"
         Me.btnEingangsfachPfadLokalAuswahl.Size = New System.Drawing.Size(26, 24)
-        Me.btnEingangsfachPfadLokalAuswahl.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnEingangsfachPfadLokalAuswahl.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnEingangsfachPfadLokalAuswahl.EvrovanClickOnEnter = false
         Me.btnEingangsfachPfadLokalAuswahl.EvrovanImageKey = Nothing
         Me.btnEingangsfachPfadLokalAuswahl.TabIndex = 36
@@ -775,14 +775,14 @@ Partial Class DocboxVorgaben
         Me.txtGlobalerEingangsfachPfad.VorgabeInfoText = "Geben Sie hier den Netzwerkpfad zum globalen Eingangsfach Verzeichnis an."
         Me.txtGlobalerEingangsfachPfad.VorgabeKey = "Docbox_EingangsfachPfadGlobal"
         Me.txtGlobalerEingangsfachPfad.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.txtGlobalerEingangsfachPfad.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.AnWerksArbeitsplatz
+        Me.txtGlobalerEingangsfachPfad.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'btnEingangsfachPfadGlobalAuswahl
         '
         Me.btnEingangsfachPfadGlobalAuswahl.Location = New System.Drawing.Point(475, 45)
         Me.btnEingangsfachPfadGlobalAuswahl.Name = "btnEingangsfachPfadGlobalAuswahl"
         Me.btnEingangsfachPfadGlobalAuswahl.Size = New System.Drawing.Size(26, 24)
-        Me.btnEingangsfachPfadGlobalAuswahl.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnEingangsfachPfadGlobalAuswahl.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnEingangsfachPfadGlobalAuswahl.EvrovanClickOnEnter = false
         Me.btnEingangsfachPfadGlobalAuswahl.EvrovanImageKey = Nothing
         Me.btnEingangsfachPfadGlobalAuswahl.TabIndex = 33
@@ -859,7 +859,7 @@ Partial Class DocboxVorgaben
         Me.VorgabeRadGroup4.VorgabeKey = "Docbox_SucheAuswahlOptionModuleAufruf"
         Me.VorgabeRadGroup4.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
         Me.VorgabeRadGroup4.VorgabeSelectedValue = -1
-        Me.VorgabeRadGroup4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.AnWerksArbeitsplatz
+        Me.VorgabeRadGroup4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanRadioButton10
         '
@@ -905,7 +905,7 @@ Partial Class DocboxVorgaben
         Me.VorgabeRadGroup3.VorgabeKey = "Docbox_SucheAuswahlOption"
         Me.VorgabeRadGroup3.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
         Me.VorgabeRadGroup3.VorgabeSelectedValue = -1
-        Me.VorgabeRadGroup3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.AnWerksArbeitsplatz
+        Me.VorgabeRadGroup3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanRadioButton8
         '
@@ -952,7 +952,7 @@ Partial Class DocboxVorgaben
         Me.VorgabeRadGroup2.VorgabeKey = "Docbox_SucheNummernOption"
         Me.VorgabeRadGroup2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
         Me.VorgabeRadGroup2.VorgabeSelectedValue = -1
-        Me.VorgabeRadGroup2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.AnWerksArbeitsplatz
+        Me.VorgabeRadGroup2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanRadioButton4
         '
@@ -1021,7 +1021,7 @@ Partial Class DocboxVorgaben
             " werden"
         Me.chkAZOrdner.VorgabeKey = "Docbox_AZROrdner"
         Me.chkAZOrdner.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.chkAZOrdner.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.AnWerksArbeitsplatzArchiv
+        Me.chkAZOrdner.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'EvrovanLabel7
         '

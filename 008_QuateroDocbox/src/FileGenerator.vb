@@ -163,7 +163,7 @@ Public Class FileGenerator
     ''' Version_451 and later expect .aaxml job files; earlier versions expect .xml.
     ''' </summary>
     Private Function GetFileExtension() As String
-        If _DocboxVersion >= DocboxConfig.DocboxVersion.Version_451 Then
+        If _DocboxVersion >= DocboxConfig.DocboxVersion.Version451 Then
             Return ".aaxml"
         End If
         Return ".xml"

@@ -216,7 +216,7 @@ Public Class SearchProvider
     ''' </summary>
     Private Function SearchKeyWord(ByVal KeyWord As String, ByVal ArchivierungsDatum As DateRange) As Boolean
         Dim Extension As String = SEARCH_FELD_KW
-        If _DocboxVersion >= DocboxConfig.DocboxVersion.Version_640 Then
+        If _DocboxVersion >= DocboxConfig.DocboxVersion.Version640OderNeuer Then
             ' From Version_640 on, the keyword is sent as a percent-encoded one-element array. For
             ' example, "P 100" becomes kw=%5B%22P+100%22%5D, which reads ["P 100"]. Older versions
             ' get the plain encoded keyword.

@@ -95,7 +95,7 @@ Public Class Struktur
         Dim tmpAZRegister As String = GetAZRegister(tmpKundeName)
         Dim tmpDatumRegister As String = GetDatumRegister(Debitor.Datum)
         If IsStringLeer(Debitor.IndividualTargetFolderPath) Then
-            retval &= "/" & tmpDatumRegister & "/" & BereicheRegister.Debitor.ToString & "/" & GetDebitorRegister(Debitor.DokumentTyp).ToString
+            retval &= "/" & tmpDatumRegister & "/" & BereicheRegister.Debitoren.ToString & "/" & GetDebitorRegister(Debitor.DokumentTyp).ToString
             ' Documents of type Sonstiges are not split by letter.
             If Debitor.DokumentTyp <> DebitorDokumentenTyp.Sonstiges Then
                 retval &= "/" & tmpAZRegister
@@ -120,7 +120,7 @@ Public Class Struktur
         ' Supplier documents are filed by value date, not by document date.
         Dim tmpDatumRegister As String = GetDatumRegister(Kreditor.ValutaDatum)
         If IsStringLeer(Kreditor.IndividualTargetFolderPath) Then
-            retval &= "/" & tmpDatumRegister & "/" & BereicheRegister.Kreditor.ToString & "/" & GetKreditorRegister(Kreditor.DokumentTyp).ToString
+            retval &= "/" & tmpDatumRegister & "/" & BereicheRegister.Kreditoren.ToString & "/" & GetKreditorRegister(Kreditor.DokumentTyp).ToString
             If Kreditor.DokumentTyp <> KreditorDokumentenTyp.Sonstiges Then
                 retval &= "/" & tmpAZRegister
             End If
@@ -202,8 +202,8 @@ Public Class Struktur
         Public Overrides Function ToString() As String
             Dim RegisterBez As String = ""
             Select Case BereicheRegister
-                Case BereicheRegister.Debitor : RegisterBez = DebitorenRegister.ToString
-                Case BereicheRegister.Kreditor : RegisterBez = KreditorenRegister.ToString
+                Case BereicheRegister.Debitoren : RegisterBez = DebitorenRegister.ToString
+                Case BereicheRegister.Kreditoren : RegisterBez = KreditorenRegister.ToString
                 Case BereicheRegister.Schriftverkehr : RegisterBez = SchriftverkehrRegister.ToString
                 Case BereicheRegister.Zeiterfassung : RegisterBez = ZeiterfassungRegister.ToString
             End Select

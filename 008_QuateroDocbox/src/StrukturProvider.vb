@@ -30,8 +30,8 @@ Public Class StrukturProvider
         End If
         Dim sBereich As String = ""
         For Each bereicheRegister As BereicheRegister In ListBereiche
-            ' Takes the first letter of each area name, for example Debitorenarchiv and
-            ' Kreditorenarchiv give "DK".
+            ' Takes the first letter of each area name, for example Debitoren and
+            ' Kreditoren give "DK".
             sBereich &= Left(bereicheRegister.ToString, 1)
         Next
         ' The parts are not zero-padded. Month 3 and day 5 become "35", so the length of this part
@@ -60,13 +60,13 @@ Public Class StrukturProvider
                             ' A form type is written only under its own area. Each area takes its
                             ' path segment from its own register property.
                             If formulartypObj.BereicheRegister = bereich Then
-                                If bereich = BereicheRegister.Debitorenarchiv Then
+                                If bereich = BereicheRegister.Debitoren Then
                                     sFtRegister = sBereich1 & "/" & formulartypObj.DebitorenRegister.ToString
-                                ElseIf bereich = BereicheRegister.Kreditorenarchiv Then
+                                ElseIf bereich = BereicheRegister.Kreditoren Then
                                     sFtRegister = sBereich1 & "/" & formulartypObj.KreditorenRegister.ToString
-                                ElseIf bereich = BereicheRegister.Schriftverkehrarchiv Then
+                                ElseIf bereich = BereicheRegister.Schriftverkehr Then
                                     sFtRegister = sBereich1 & "/" & formulartypObj.SchriftverkehrRegister.ToString
-                                ElseIf bereich = BereicheRegister.Zeiterfassungsarchiv Then
+                                ElseIf bereich = BereicheRegister.Zeiterfassung Then
                                     sFtRegister = sBereich1 & "/" & formulartypObj.ZeiterfassungRegister.ToString
                                 End If
                                 stream.WriteLine()

@@ -11,7 +11,7 @@ Public Class AnzeigeElemente
     Dim m_frmMain As MainForm     ' von diesem Formular  tadelbereich wird gestartet
     Dim bsDokumente As New BindingSource
 
-    Private Sub FilterInit(ByRef clsDaten As Daten.Datenabfragen)
+    Private Sub FilterInit(ByRef clsDaten As Datenabfragen)
         clsDaten.Filter_AdresseNr = -1
         clsDaten.Filter_Beschreibung = ""
         clsDaten.Filter_ProjektNummer = ""
@@ -28,7 +28,7 @@ Public Class AnzeigeElemente
     ''' <returns></returns>
     ''' <remarks></remarks>
     Private Function GetSqlDT() As DataTable
-        Dim clsDaten As New Daten.Datenabfragen
+        Dim clsDaten As New Datenabfragen
         Dim strSuchbegriff As String
 
         Try

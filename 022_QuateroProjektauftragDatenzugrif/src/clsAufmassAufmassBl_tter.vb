@@ -138,7 +138,7 @@ Partial Public Class clsAufmassPositionDetails
     Public Overrides Sub SaveChanges()
         SaveChanges(New tblAuftrag_Aufmass_Mengen_DetailsTableAdapters.Auftrag_Aufmass_Mengen_DetailsTableAdapter)
     End Sub
-    Public Sub SaveChanges(ByVal objDA As tblAuftrag_Aufmass_Mengen_DetailsTableAdapters.Auftrag_Aufmass_Mengen_DetailsTableAdapter)
+    Public Overloads Sub SaveChanges(ByVal objDA As tblAuftrag_Aufmass_Mengen_DetailsTableAdapters.Auftrag_Aufmass_Mengen_DetailsTableAdapter)
 
         ' Without order, sheet and position keys nothing is written, and no error is raised.
         If LfdZaehler <> 0 AndAlso AuftragNr <> "" AndAlso BlattNr <> "" Then

@@ -783,7 +783,7 @@ Public Class clsAufmassPosition
         Return True
     End Function
 
-    Overrides Function XMLExportDefinition(Optional Art As ExportArt = ExportArt.Undefiniert) As Collection(Of clsXMLObjectPropertyConnector)
+    Overrides Function XMLExportDefinition(Optional Art As Integer = 0) As Collection(Of clsXMLObjectPropertyConnector)
         Dim list As New Collection(Of clsXMLObjectPropertyConnector)
         list.Add(New clsXMLObjectPropertyConnector(Me, "LfdZaehler", 0I))
         list.Add(New clsXMLObjectPropertyConnector(Me, "Menge", 0I))

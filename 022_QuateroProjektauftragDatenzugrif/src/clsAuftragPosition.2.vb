@@ -5,7 +5,6 @@ Imports Quatero.ProjektRegieauftrag.Basis
 Imports Quatero.Basis
 
 Imports System.ComponentModel
-Imports System.ComponentModel.INotifyPropertyChanged
 Imports System.Runtime.CompilerServices
 Imports System.Collections.Specialized
 Imports System.Collections.ObjectModel

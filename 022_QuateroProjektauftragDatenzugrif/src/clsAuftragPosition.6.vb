@@ -189,12 +189,12 @@ Partial Public Class clsAuftragPosition
 		End If
 	End Function
 
-    Public Overrides Sub ReadFromArtikelSuche(objSource As Artikel.Suchen.Suche)
+    Public Overrides Sub ReadFromArtikelSuche(objSource As Artikel.Suchen.Suche) Implements Kostenueberwachung.Datenzugriff.IReadFromArtikelSuche.ReadFromArtikelSuche
         ' The long text is read only outside GAEB bidder mode.
         ReadFromArtikelSuche(objSource, Not Projektauftrag.GAEB_Modus_Bieter_Bearbeitung, True, True)
     End Sub
 
-    Public Overrides Sub CreateUndoCopy()
+    Public Overrides Sub CreateUndoCopy() Implements Kostenueberwachung.Datenzugriff.IReadFromArtikelSuche.CreateUndoCopy
 
         ' The copy is a new position created by the parent collection, holding this position's
         ' current values.
@@ -202,12 +202,12 @@ Partial Public Class clsAuftragPosition
         objUndoCopy.CopyToTemp(Me)
 
     End Sub
-    Public Overrides Sub DeleteUndoCopy()
+    Public Overrides Sub DeleteUndoCopy() Implements Kostenueberwachung.Datenzugriff.IReadFromArtikelSuche.DeleteUndoCopy
 
         objUndoCopy = Nothing
 
     End Sub
-    Public Overrides Sub RestoreUndoCopy()
+    Public Overrides Sub RestoreUndoCopy() Implements Kostenueberwachung.Datenzugriff.IReadFromArtikelSuche.RestoreUndoCopy
 
         ' Does nothing when no copy exists, including after DeleteUndoCopy.
         If objUndoCopy IsNot Nothing Then CopyFrom(objUndoCopy)
@@ -221,7 +221,7 @@ Partial Public Class clsAuftragPosition
         ReadFromArtikel(objSource, Unterartikel, Dateilinks, Rohstoffe, KurzTextÜbernehmen, LohnminutenÜbernehmen, MaterialÜbernehmen, False, False)
     End Sub
 
-        Public Sub ReadFromArtikel(objSource As ArtikelSuchSatz, Unterartikel As Collection, Dateilinks As Collection,
+        Public Overloads Sub ReadFromArtikel(objSource As ArtikelSuchSatz, Unterartikel As Collection, Dateilinks As Collection,
                                             Rohstoffe As Collection,
             KurzTextÜbernehmen As Boolean, LohnminutenÜbernehmen As Boolean, MaterialÜbernehmen As Boolean, VorhandeneUnterPosMengenErhalten As Boolean, VorhandeneDateilinksErhalten As Boolean)
 

@@ -287,6 +287,13 @@ Partial Public MustInherit Class clsBaseAuftragPosition
     End Sub
 
     ''' <summary>
+    ''' A link of the order's supplement table belongs to the position with its LfdZaehler.
+    ''' </summary>
+    Private Function IstNachtragLinkDieserPosition(Link As tblAuftrag_Positionen_Angebot_NT.Auftrag_Positionen_Angebot_NTRow) As Boolean
+        Return Link.RowState <> DataRowState.Deleted AndAlso Link.LfdZaehler = LfdZaehler
+    End Function
+
+    ''' <summary>
     ''' Exists only in offer status or MinStatus; in every other status this returns Nothing. The
     ''' result is cached until ReloadNachtragPositionenLinks.
     ''' </summary>

@@ -16,6 +16,17 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 #Region "Abruf"
 #Region "Deckungsbeitrag kalulieren"
     ''' <summary>
+    ''' What the amount given to SetDeckungsbeitrag means: a change of the contribution margin per
+    ''' labour hour, or of the net price (after or before the EUR surcharge) or of the gross price.
+    ''' </summary>
+    Public Enum TypSetDeckungsbeitragAenderArt
+        DeckungsbeitragProStunde
+        VKNetto
+        VKNettoVorEURZuschlag
+        VKBrutto
+    End Enum
+
+    ''' <summary>
     ''' Deckungsbeitrag nur für diese Position erhöhen
     ''' EP anpassen)
     ''' </summary>
@@ -870,7 +881,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         Me.CopyFrom(P, False, CType(3051, ProjektRegieauftrag.Basis.ProjektRegieGlobals.TypPositionKopieroptionen))
     End Sub
 
-    Public Overridable Sub CopyFrom(ByVal P As clsBasePosition, ByVal CheckGAEB As Boolean)
+    Public Overloads Overridable Sub CopyFrom(ByVal P As clsBasePosition, ByVal CheckGAEB As Boolean)
         Me.CopyFrom(P, CheckGAEB, CType(3051, ProjektRegieauftrag.Basis.ProjektRegieGlobals.TypPositionKopieroptionen))
     End Sub
 

@@ -783,7 +783,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
     ''' <summary>
     ''' KalkPos.KalkDetails is passed as the target for the values.
     ''' </summary>
-    Public Shared Sub PositionKalkulieren(KalkPos As clsBaseAuftragPosition,
+    Public Overloads Shared Sub PositionKalkulieren(KalkPos As clsBaseAuftragPosition,
                                       MittelwertLohnEKBestimmen As Boolean,
                                       DruckwerteKalkulieren As Boolean,
                                       Optional TeilKalkulation As clsBaseTeilKalkulation = Nothing)

@@ -14,7 +14,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
     ''' current KalkDetails are returned unchanged. A group sums its sub-lines, a package start
     ''' calculates its package, and subtotal and material lines compute their subtotal.
     ''' </summary>
-    Public Overridable Function PositionKalkulieren(ByVal KalkulationErzwingen As Boolean,
+    Public Overloads Overridable Function PositionKalkulieren(ByVal KalkulationErzwingen As Boolean,
                                         ByVal MittelwertLohnEKBestimmen As Boolean,
                                         ByVal UseTempCopy As Boolean,
                                         ByVal DruckwerteKalkulieren As Boolean,

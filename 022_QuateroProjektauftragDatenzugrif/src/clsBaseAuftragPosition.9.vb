@@ -639,23 +639,6 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         End Set
     End Property
 
-    Public Property ModusLohnEPAenderung() As TypPositionLohnEPAenderung
-        Get
-            Return _ModusLohnEPAenderung
-        End Get
-        Set(ByVal value As TypPositionLohnEPAenderung)
-            _ModusLohnEPAenderung = value
-        End Set
-    End Property
-    Public Property ModusFremdEPAenderung() As TypPositionMaterialEPAenderung
-        Get
-            Return _ModusFremdEPAenderung
-        End Get
-        Set(ByVal value As TypPositionMaterialEPAenderung)
-            _ModusFremdEPAenderung = value
-        End Set
-    End Property
-
     ''' <summary>
     ''' Legt den Eingabemodus bei der Materialänderung fest
     ''' </summary>

@@ -574,13 +574,6 @@ Partial Public MustInherit Class clsBaseAuftragPosition
     Dim dblEP As Double
     Public dblBruttoPreis As Double
 
-    Public Property PauschalLohnEP As Double
-    Public Property PauschalMaterialEP As Double
-    Public Property PauschalFremdEP As Double
-
-    Public Property LastEP As Double
-    Public Property LastMulti As Double
-
     Protected objKalkDatenCache As clsPositionKalkCache
 
 
@@ -664,8 +657,6 @@ Partial Public MustInherit Class clsBaseAuftragPosition
     Private blnSelected2 As Boolean
 
     Private objChildren As ObservableCollection(Of clsBaseAuftragPosition)
-
-    Public Property UpdatePreisAusgabeUnterdrücken As Boolean
 
     Private blnKalkDetailsVisible As Boolean
     Private blnPara35AuswertungAussetzen As Boolean

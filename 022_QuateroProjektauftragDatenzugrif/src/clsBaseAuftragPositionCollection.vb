@@ -773,7 +773,7 @@ Public MustInherit Class clsBaseAuftragPositionCollection
     ''' Stored under the key "K" &amp; MWSTID. Returns Nothing when nothing is stored for that
     ''' ID.
     ''' </summary>
-    Default Public Overridable ReadOnly Property KalkDetails(MWSTID As Integer) As clsKalkulationDetails
+    Public Overridable ReadOnly Property KalkDetails(MWSTID As Integer) As clsKalkulationDetails
         Get
             If objColKalkDetailsMWST IsNot Nothing AndAlso objColKalkDetailsMWST.Contains("K" & MWSTID) Then
                 Return objColKalkDetailsMWST.Item("K" & MWSTID)

@@ -262,7 +262,7 @@ Partial Public Class clsPositionCollection
     ''' <summary>
     ''' For IGOBDDatenquelle, renumbering works directly on the database.
     ''' </summary>
-    Public Overridable Sub LfdNrNeuNummerieren() Implements IGOBDDatenquelle.LfdNrNeuNummerieren
+    Public Overridable Sub LfdNrNeuNummerieren()
         RenumberDB()
     End Sub
 

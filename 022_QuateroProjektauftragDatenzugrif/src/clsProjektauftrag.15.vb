@@ -689,49 +689,6 @@ Partial Public Class clsProjektauftrag
         Return ""
     End Function
 
-    Public ReadOnly Property Sachbearbeiter As String
-        Get
-            ' Per-status clerks apply only when the global setting is on. Otherwise, and for
-            ' status groups without a case, the order's own clerk is returned.
-            If GlobaleVorgaben.AUFTR_SachbearbProStatus Then
-                Select Case evrovanProjektauftrag.GetStatusFürUnterpos(AuftragStatus)
-                    Case CInt(evrovanProjektauftrag.TypAuftragStatus.StatusAngebot)
-                        If Not AktAngebot Is Nothing Then
-                            Return AktAngebot.Sachbearbeiter
-                        Else
-                            Return ""
-                        End If
-
-                    Case CInt(evrovanProjektauftrag.TypAuftragStatus.StatusStunden)
-                        ' The final invoice falls in the hours group but keeps its own clerk.
-                        If AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.StatusSchlußRechnung Then
-                            Return SachbearbeiterStatusSchlussrechnung
-                        Else
-                            Return SachbearbeiterStatusAuftrag
-                        End If
-                    Case evrovanProjektauftrag.TypAuftragStatus.StatusAbschlagRechnung
-                        If Not AktABRechnung Is Nothing Then
-                            Return AktABRechnung.Sachbearbeiter
-                        Else
-                            Return ""
-                        End If
-                    Case evrovanProjektauftrag.TypAuftragStatus.StatusGutschrift
-                        If Not AktGutschrift Is Nothing Then
-                            Return AktGutschrift.Sachbearbeiter
-                        Else
-                            Return ""
-                        End If
-                    Case evrovanProjektauftrag.TypAuftragStatus.StatusLieferschein
-                        If Not AktLieferschein Is Nothing Then
-                            Return AktLieferschein.Sachbearbeiter
-                        Else
-                            Return ""
-                        End If
-                End Select
-            End If
-            Return AuftragDaten.Sachbearbeiter
-        End Get
-    End Property
 
 #End Region
 

@@ -63,6 +63,44 @@ Partial Public Class clsProjektauftrag
             PropertyChanged("Sachbearbeiter")
         End Set
         Get
+            ' Per-status clerks apply only when the global setting is on. Otherwise, and for
+            ' status groups without a case, the order's own clerk is returned.
+            If GlobaleVorgaben.AUFTR_SachbearbProStatus Then
+                Select Case evrovanProjektauftrag.GetStatusFürUnterpos(AuftragStatus)
+                    Case CInt(evrovanProjektauftrag.TypAuftragStatus.StatusAngebot)
+                        If Not AktAngebot Is Nothing Then
+                            Return AktAngebot.Sachbearbeiter
+                        Else
+                            Return ""
+                        End If
+
+                    Case CInt(evrovanProjektauftrag.TypAuftragStatus.StatusStunden)
+                        ' The final invoice falls in the hours group but keeps its own clerk.
+                        If AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.StatusSchlußRechnung Then
+                            Return SachbearbeiterStatusSchlussrechnung
+                        Else
+                            Return SachbearbeiterStatusAuftrag
+                        End If
+                    Case evrovanProjektauftrag.TypAuftragStatus.StatusAbschlagRechnung
+                        If Not AktABRechnung Is Nothing Then
+                            Return AktABRechnung.Sachbearbeiter
+                        Else
+                            Return ""
+                        End If
+                    Case evrovanProjektauftrag.TypAuftragStatus.StatusGutschrift
+                        If Not AktGutschrift Is Nothing Then
+                            Return AktGutschrift.Sachbearbeiter
+                        Else
+                            Return ""
+                        End If
+                    Case evrovanProjektauftrag.TypAuftragStatus.StatusLieferschein
+                        If Not AktLieferschein Is Nothing Then
+                            Return AktLieferschein.Sachbearbeiter
+                        Else
+                            Return ""
+                        End If
+                End Select
+            End If
             Return AuftragDaten.Sachbearbeiter
         End Get
     End Property
@@ -373,7 +411,7 @@ Partial Public Class clsProjektauftrag
 
         End Set
     End Property
-    Public ReadOnly Property ZUGFeRD_MWSTInfo As String Implements IZUGFeRD_DateianhangVerarbeitung.ZUGFeRD_MWSTInfo
+    Public ReadOnly Property ZUGFeRD_MWSTInfo As String
         Get
             Dim strInfoMWST As String = ""
             ' Credit note recipients are checked only when the main address has no VAT ID; an
@@ -561,11 +599,6 @@ Partial Public Class clsProjektauftrag
             Return evrovanProjektauftrag.CalcLohnSelbstkosten(MontageDMProMin, GemeinkostenVorgabe, LohngebundeneKostenVorgabe, 100, 100)
         End Get
     End Property
-    Public Enum TypZuAbschlagDBBeachtung
-        AbSchlagsränderBeachten = 1
-        MengeAusZuAbschlägenGebildet = 2
-        MengeAusZuAbschlägenGebildetbeiZuAbschlag = 3
-    End Enum
     Public Property MitZuschlaegen() As TypZuAbschlagDBBeachtung
         Get
             ' Before AuftragDaten exists, the value is held in the private field so the setting is
@@ -690,25 +723,6 @@ Partial Public Class clsProjektauftrag
         Set(ByVal Value As Integer)
             AuftragDaten.OZSchrittweite = Value
             PropertyChanged("OZSchrittweite")
-        End Set
-    End Property
-    Overridable Property RundungstabelleVerwenden() As Boolean Implements IProjektRegieVorgang.RundungstabelleVerwenden
-        Get
-            Return AuftragDaten.RundungVerwenden
-        End Get
-        Set(ByVal Value As Boolean)
-            If Value Then
-                ' Turning rounding on for an order without a rounding table fills it through
-                ' RundungsTabelleÜbernehmen; objDTRundung is cleared so the copy held in memory is
-                ' not reused.
-                If Rundungstabelle.Count = 0 Then
-                    evrovanProjektauftrag.RundungsTabelleÜbernehmen(AuftragNr)
-                    objDTRundung = Nothing
-                    PropertyChanged("Rundungstabelle")
-                End If
-            End If
-            AuftragDaten.RundungVerwenden = Value
-            PropertyChanged("RundungstabelleVerwenden")
         End Set
     End Property
 

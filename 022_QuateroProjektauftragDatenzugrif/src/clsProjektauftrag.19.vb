@@ -352,7 +352,7 @@ Partial Public Class clsProjektauftrag
         End If
     End Sub
 
-    Public Function ZUGFeRD_Uebertragung_Moeglich() As Boolean
+    Public Function ZUGFeRD_Uebertragung_Moeglich() As Boolean Implements IZUGFeRD_DateianhangVerarbeitung.ZUGFeRD_Uebertragung_Moeglich
         ' Attachments can only be transferred when XRechnung or ZUGFeRD 2.1 output is enabled.
         Return XRechnungErzeugen OrElse ZUGFeRD2_1_Erzeugen
     End Function
@@ -363,7 +363,7 @@ Partial Public Class clsProjektauftrag
 
 #Region "IZUGFeRDErzeugung"
 
-    Public Sub RaiseEvent_ZUGFeRDDatenChanged() Implements IZUGFeRDErzeugung.RaiseEvent_ZUGFeRDDatenChanged
+    Public Sub RaiseEvent_ZUGFeRDDatenChanged() Implements IProjektRegieVorgang.RaiseEvent_ZUGFeRDDatenChanged
         RaiseEvent ZUGFeRDDatenChanged()
     End Sub
 

@@ -323,7 +323,7 @@ Partial Public Class clsProjektauftrag
 
     End Function
 
-    Public Property ZUGFeRD_Zeilenumbruchzeichen As String Implements IZUGFeRDErzeugung.ZUGFeRD_Zeilenumbruchzeichen
+    Public Property ZUGFeRD_Zeilenumbruchzeichen As String
         Get
             ' The value is loaded only while the cached field equals "nix". After that the
             ' cached value is returned without rereading. With no stored row, the default
@@ -383,7 +383,7 @@ Partial Public Class clsProjektauftrag
         PropertyChanged("XRechnungMeldungen")
     End Sub
 
-    Public ReadOnly Property ZUGFeRD_Dokumente As clsZUGFeRD_DateianhangCollection Implements IZUGFeRD_DateianhangVerarbeitung.ZUGFeRD_Dokumente
+    Public ReadOnly Property ZUGFeRD_Dokumente As clsZUGFeRD_DateianhangCollection
         Get
             ' The list is read from the stored row only once and then kept. With no row or a
             ' null value, an empty collection bound to this order is used instead.
@@ -411,7 +411,7 @@ Partial Public Class clsProjektauftrag
             ZUGFeRD_Variante = 5
         End Set
     End Property
-    Public ReadOnly Property ZUGFeRD_PDFErstellen As Boolean Implements IZUGFeRDErzeugung.ZUGFeRD_PDFErstellen
+    Public ReadOnly Property ZUGFeRD_PDFErstellen As Boolean
         Get
             ' Bit 1 of the variant decides whether a PDF is made. An unset or non-numeric
             ' variant reads as 0, so no PDF is made.

@@ -39,7 +39,7 @@ Partial Public Class clsProjektauftrag
     Public Function CreateZUGFeRD2_1_XMLDatei(ByVal AuftragStatus As evrovanProjektauftrag.TypAuftragStatus, ByVal SonstKey As String, ByVal Druckdatum As DateTime, ByVal Druckwährung As String,
                                               ByVal Zahlzieldatum As DateTime, ByVal Teilbeträge As System.Collections.ObjectModel.Collection(Of clsBruttoNettoBetrag), ByVal VorgabeXMLDateiname As String, ByVal _XRechnungErstellen As Boolean,
                                               ByVal LeitwegID As String, ByVal SkontoBeträge As List(Of clsSkontoTeilbetrag), ByVal Vortext As String, ByVal Zahltext As String, ByVal Schlußtext As String,
-                                              ByRef objXMLOut As XmlDocument, ByVal PDFDateiname As String) As String Implements quatero.Druckengine.Interfaces.IZUGFeRDErzeugung.CreateZUGFeRD2_1_XMLDatei
+                                              ByRef objXMLOut As XmlDocument, ByVal PDFDateiname As String) As String
 
 
         ' Die Reihenfolge der im Schema vorgegebenen Elemente muss den Anforderungen genügen. Insbesondere zahlungsbezogene Daten haben eine feste Reihenfolge.

@@ -439,7 +439,7 @@ Partial Public Class clsProjektauftrag
 	''' group is queried only when the template uses a variable under its name.
 	''' </summary>
 	Private Sub SummenDruckVariablenDefinieren(ByVal DatenEmpfänger As Druckengine.Interfaces.IVariablenÜbergabe, _
-										ByVal DesignModus As Boolean) Implements quatero.Druckengine.Interfaces.IZUGFeRDErzeugung.ErgänzeVariablenFürTextobjekte
+										ByVal DesignModus As Boolean)
 		Dim ldNettoAbschlag, ldBruttoAbschlag, ldNettoRegie, ldBruttoRegie, ldDebiZahlbetragNetto, ldDebiZahlbetragBrutto As Double, _
 		 ldDebiSkontoGrenzdatum As Date, ldRechBetragSkonto, ldBruttoSkonto, ldDebiSkontoProzent As Double, _
 		 ldDebiMinderungBetragNetto, ldDebiMinderungBetragBrutto, ldMahnsperreBetrag, ldDebiAzvBetragNetto, ldDebiAzvBetragBrutto, ldDebiAzvProzent As Double, _

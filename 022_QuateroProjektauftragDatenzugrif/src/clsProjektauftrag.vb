@@ -430,7 +430,7 @@ Partial Public Class clsProjektauftrag
         End Set
     End Property
 
-    Public Overridable Sub AfterDateiVerarbeitungArchivierung(Dateiname As String, Meldungstext As String, FrageFormCaption As String, Optional ArchivierungFrageUnterdrücken As Boolean = False) Implements IZUGFeRD_DateianhangVerarbeitung.AfterDateiVerarbeitungArchivierung
+    Public Overridable Sub AfterDateiVerarbeitungArchivierung(Dateiname As String, Meldungstext As String, FrageFormCaption As String, Optional ArchivierungFrageUnterdrücken As Boolean = False)
 
     End Sub
 

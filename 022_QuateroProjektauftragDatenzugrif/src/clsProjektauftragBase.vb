@@ -143,8 +143,7 @@ Partial Public Class clsProjektauftrag
 #Region " DEL- Notierung "
 
     Public Function GetDELNotierungen(AuftragStatus As Integer,
-                                             SonstKey As String) As clsAuftrag_DEL_NotierungenZuStatusCollection _
-                                             Implements Basis.Interfaces.IDELNotierungen.GetDELNotierungen
+                                             SonstKey As String) As clsAuftrag_DEL_NotierungenZuStatusCollection
         ' A collection is matched on both status and SonstKey. Reading DELNotierungen here also
         ' builds the list, so the field used below is never Nothing.
         Dim coll = DELNotierungen.Where(Function(p) p.AuftragStatus = AuftragStatus AndAlso
@@ -160,8 +159,7 @@ Partial Public Class clsProjektauftrag
 
     Public ReadOnly Property DELNotierungen() As _
                                                  ObjectModel.ObservableCollection(Of
-                                                     clsAuftrag_DEL_NotierungenZuStatusCollection) _
-                                                 Implements Basis.Interfaces.IDELNotierungen.DELNotierungen
+                                                     clsAuftrag_DEL_NotierungenZuStatusCollection)
         Get
             ' Built once. There is one collection per quote (keyed by NACHTRKZ), a single one for
             ' the order confirmation, and one per partial invoice, delivery note and credit note.
@@ -216,8 +214,6 @@ Partial Public Class clsProjektauftrag
 #End Region
 
 #Region " Events definieren "
-
-    Public Event ZUGFeRDDatenChanged As ProjektRegieauftrag.Basis.IProjektRegieVorgang.ZUGFeRDDatenChangedEventHandler Implements ProjektRegieauftrag.Basis.IProjektRegieVorgang.ZUGFeRDDatenChanged
 
     ''' <summary>
     ''' The edit and append permissions of every positions collection may depend on the document

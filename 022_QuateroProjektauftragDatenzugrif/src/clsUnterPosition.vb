@@ -904,7 +904,7 @@ Public Class clsUnterposition
     Private objUndoCopy As clsUnterposition
 
 
-    Public Overrides Sub CreateUndoCopy()
+    Public Overrides Sub CreateUndoCopy() Implements Kostenueberwachung.Datenzugriff.IReadFromArtikelSuche.CreateUndoCopy
         ' The copy suppresses parent recalculation, so filling it does not change the parent's
         ' totals. RestoreUndoCopy goes through CopyFrom, which suppresses on this object.
         objUndoCopy = ParentPositionCollection.CreatePosition(False)
@@ -912,18 +912,18 @@ Public Class clsUnterposition
         CopyTo(objUndoCopy)
     End Sub
 
-    Public Overrides Sub DeleteUndoCopy()
+    Public Overrides Sub DeleteUndoCopy() Implements Kostenueberwachung.Datenzugriff.IReadFromArtikelSuche.DeleteUndoCopy
         objUndoCopy = Nothing
     End Sub
 
-    Public Overrides Sub RestoreUndoCopy()
+    Public Overrides Sub RestoreUndoCopy() Implements Kostenueberwachung.Datenzugriff.IReadFromArtikelSuche.RestoreUndoCopy
         If objUndoCopy Is Nothing = False Then
             CopyFrom(objUndoCopy)
         End If
 
     End Sub
 
-    Public Overrides Sub ReadFromArtikelSuche(objSource As Global.Quatero.Artikel.Suchen.Suche)
+    Public Overrides Sub ReadFromArtikelSuche(objSource As Global.Quatero.Artikel.Suchen.Suche) Implements Kostenueberwachung.Datenzugriff.IReadFromArtikelSuche.ReadFromArtikelSuche
 
         ' Loading article data overwrites the quantity, so the quantity entered before is put
         ' back.
@@ -946,7 +946,7 @@ Public Class clsUnterposition
         ReadFromArtikel(objSource, Nothing, Rohstoffe, KurzTextÜbernehmen, LohnminutenÜbernehmen, MaterialÜbernehmen)
     End Sub
 
-    Public Sub ReadFromArtikel(ByVal objSource As ArtikelSuchSatz, KurzTextÜbernehmen As Boolean, LohnminutenÜbernehmen As Boolean, MaterialÜbernehmen As Boolean)
+    Public Overloads Sub ReadFromArtikel(ByVal objSource As ArtikelSuchSatz, KurzTextÜbernehmen As Boolean, LohnminutenÜbernehmen As Boolean, MaterialÜbernehmen As Boolean)
         Dim Unterartikel As Collection = Nothing
         ' Suppressed so the many values set by the article load do not each retotal the parent.
         ParentPosUpdateUnterdrücken = True

@@ -1369,7 +1369,7 @@ Public Class clsUnterpositionCollection
         Return "Positionen aus denen sich der Preis der Hauptposition errechnet"
     End Function
 
-    Public Sub SetEingrenzung(ByVal VonDatum As Date, ByVal BisDatum As Date) Implements GOBD.Interfaces.IGOBDDatenquelle.SetEingrenzung
+    Public Sub SetEingrenzung(ByVal VonDatum As Date, ByVal BisDatum As Date)
     End Sub
 
     ''' <summary>

@@ -33,7 +33,7 @@ Partial Public Class evrovanProjektauftrag
 #End Region
 
 #Region "Globale Vorgaben"
-	Private Shared objProjektVorgaben As quatero.Basis.Vorgaben.clsVorgaben
+	Private Shared objProjektVorgaben As clsVorgaben
 #End Region
 
 #Region "Konstanten"

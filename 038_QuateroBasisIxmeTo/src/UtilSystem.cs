@@ -18,7 +18,12 @@ namespace Quatero.Basis.IxmeTo {
         public static string GetComputerName() {
             System.Int64 lngX = 16L;
             string lpbuffer = Strings.Space((int)lngX);
-            int status = GetComputerNameA(ref lpbuffer, ref lngX);
+            try {
+                int status = GetComputerNameA(ref lpbuffer, ref lngX);
+            } catch (System.Exception e) when (e is DllNotFoundException || e is EntryPointNotFoundException) {
+                // Where kernel32 can't be had, the framework names the computer.
+                return Environment.MachineName;
+            }
             return Strings.Left(lpbuffer, (int)lngX);
         }
 

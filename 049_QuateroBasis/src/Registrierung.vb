@@ -44,6 +44,8 @@ Public Class Registrierung
 
 
     Public Enum Modul
+        ''' <summary>No single module: asks for the programme's release as a whole.</summary>
+        Alles = 0
         Wärmebedarfsberechnung = 1
         HeizkörperAuslegung = 2
         EinrohrAuslegung = 3
@@ -107,6 +109,8 @@ Public Class Registrierung
         UnregLZV = 1
         RegLZV = 2
         Vollversion = 3
+        ''' <summary>A stored registration whose check digit does not fit.</summary>
+        manipuliert = 4
     End Enum
 
 
@@ -322,6 +326,10 @@ Public Class Registrierung
             End If
         ElseIf bytVersion = enuVersion.UnregLZV Then
             If GetKundenname() = "Testversion" Or GetKundennummer() = "999999" Then
+                Return True
+            End If
+        ElseIf bytVersion = enuVersion.manipuliert Then
+            If GetRegistrierung(True) <> "Testversion" AndAlso Not RegKeyOK(GetRegistrierung(True)) Then
                 Return True
             End If
         End If

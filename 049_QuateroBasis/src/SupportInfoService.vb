@@ -31,6 +31,7 @@ Public Class SupportInfoService
     Public Interface ISupportInfoProvider
         Function CheckSendInformationNow() As Boolean
         Function SendSupportInformation() As Boolean
+        Property ApplicationKey As String
     End Interface
 
 End Class

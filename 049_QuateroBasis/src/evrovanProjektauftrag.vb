@@ -959,6 +959,18 @@ Fehler:
         Z_EUR_Zuschlag = 130
         Z_Arbeitswert = 140
         Z_RegieTextposition = 150 'Regieaufträge
+        ''' <summary>
+        ''' Kinds named by the import, export and GAEB code with no twin above: the calculation
+        ''' line of the whole order, the labour or service share split off an imported position, a
+        ''' sub position, and the GAEB follow-up, eventual, alternative and attribute lines.
+        ''' </summary>
+        Gesamtkalkulation = 160
+        Zusatzposition = 170
+        Unterposition = 180
+        Folgepos = 190
+        Eventualpos = 200
+        Alternativpos = 210
+        Positionsattribut = 220
 
         ''' <summary>
         ''' These alias Z_Titel and Z_Hauptabschnitt. Types 10 to 40 are the hierarchy levels used

@@ -23,6 +23,14 @@ Public Enum AuftragPositionsarten
     Z_GesamtSumme = 110
     Z_Textbaustein = 120
     Z_EUR_Zuschlag = 130 'Eur.posten , nur für Aufteilung auf angehakte Positionen
+    ''' <summary>
+    ''' Line kinds of the ZUGFeRD and range code with no twin above: free check lines, added text,
+    ''' list headers and from-to lines are not sold.
+    ''' </summary>
+    PositionsartFreieCheckposition = 230
+    Zusatztext = 240
+    Listenkopf = 250
+    PositionsartVonBis = 260
 
     ''' <summary>
     ''' The hierarchy bounds reuse existing values: Z_MinHierarchiestufe is 10 (Z_Titel) and

@@ -160,12 +160,12 @@ Public Class clsUGSSatz_A
     ''' </summary>
     Public Shared Function ArtikelBestellNrSuchen(ByVal HKZ As String, ByVal BestNr As String, ByVal LangtextLesen As Boolean, ByVal AlleHKZFallsNichtGefunden As Boolean, ByVal Preisgruppe As String) As ArtikelSuchSatz
         Dim S As New Suche
-        S.AufrufVonModul = ArtikelSuchenStored.eAufrufModule.Auftrag
+        S.AufrufVonModul = ArtikelSuchenStored.eAufrufModule.Projekt
         S.HKZ = HKZ
-        S.SuchIndex = ArtikelSuche.SuchIndexe.BestellNr
+        S.SuchIndex = ArtikelSuche.SuchIndexe.cnstBestellNrSuche
         S.LangTextLesen = LangtextLesen
         S.Suchbegriff = BestNr.Trim
-        S.Suchart = ArtikelSuchenStored.enumSuchRichtung.vonBis
+        S.Suchart = ArtikelSuchenStored.enumSuchRichtung.Naechster
         S.PreisPerBeruecksichtigen = True
         S.PreisGruppe = Preisgruppe
         S.StartSatzSuche(False)

@@ -152,7 +152,9 @@ Public Class ProjektRegieGlobals
                                        LagerEigenenHändlerBuchen As Boolean) As Integer
         Dim ArtikelSatzVerarbeiten As ArtikelSatzVerarbeiten
         Dim FehlerMeldungPrüfeZugngLgr As String = ""
-        Dim Lagerbuchung As New Buchen(True)
+        ' Buchen stands in Quatero.Lager, a part that uses this one, so it is loaded at run time
+        ' (late bound) rather than referenced.
+        Dim Lagerbuchung As Object = New Quatero.Basis.Datentypen.ClassLoader("Quatero.Lager", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Quatero.Lager.dll"), "Quatero.Lager.Buchen").GetInctance(True)
         Dim Result As Integer = 0
         Dim BuchDatum As Date = _BuchungsDatum
 
@@ -186,7 +188,7 @@ Public Class ProjektRegieGlobals
             If MengeZugang > 0 Then
                 Lagerbuchung.Lager = LagerFürZugang
                 Lagerbuchung.BuchMenge = MengeZugang
-                Lagerbuchung.BuchungsArt = Buchen.BuchArt.LagerZugang
+                Lagerbuchung.BuchungsArt = 1 'Buchen.BuchArt.Zugang
                 ' The same Buchen object is reused, so the fields set above also apply to the
                 ' outgoing booking.
                 Lagerbuchung.Buchen(False)
@@ -197,7 +199,7 @@ Public Class ProjektRegieGlobals
             If MengeAbgang > 0 Then
                 Lagerbuchung.Lager = LagerFürAbgang
                 Lagerbuchung.BuchMenge = MengeAbgang
-                Lagerbuchung.BuchungsArt = Buchen.BuchArt.LagerAbgang
+                Lagerbuchung.BuchungsArt = 2 'Buchen.BuchArt.Abgang
                 Lagerbuchung.Buchen(False)
                 Result = Lagerbuchung.AbgangID
             End If

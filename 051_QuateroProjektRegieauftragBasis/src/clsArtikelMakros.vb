@@ -70,12 +70,12 @@ Public Class clsArtikelMakros
 
         Public Function ArtikelSuchen(LangtextLesen As Boolean, RohstoffeKalkulieren As Boolean) As Suche
             Dim A As New Suche
-            A.AufrufVonModul = ArtikelSuchenStored.eAufrufModule.Projektauftrag
+            A.AufrufVonModul = ArtikelSuchenStored.eAufrufModule.Projekt
             A.HKZ = Row("Haendler")
-            A.SuchIndex = ArtikelSuche.SuchIndexe.Artikelnummer
+            A.SuchIndex = ArtikelSuche.SuchIndexe.cnstArtikelNrSuche
             A.LangTextLesen = LangtextLesen
             A.Suchbegriff = Row("ArtikelNr").ToString
-            A.Suchart = ArtikelSuchenStored.enumSuchRichtung.Genau
+            A.Suchart = ArtikelSuchenStored.enumSuchRichtung.Exakt
             A.PreisPerBeruecksichtigen = True
             A.RohstoffeLesen = RohstoffeKalkulieren
             ' Raw material calculation and MitKupfer are always set opposite to each other.

@@ -1179,7 +1179,7 @@ ByVal Z As Generic.List(Of Quatero.ProjektRegieauftrag.Basis.clsPositionFehlerWa
             ' so they never cause a mismatch.
             For Each etx As String In S
                 ' Nummer is matched as text, so "12" finds 4123.
-                If InStr(Me.Nummer, etx, CompareMethod.Text) > 0 Then Continue For
+                If InStr(CStr(Me.Nummer), etx, CompareMethod.Text) > 0 Then Continue For
                 If InStr(Me.Suchname, etx, CompareMethod.Text) > 0 Then Continue For
                 If InStr(Me.VertretenDurch, etx, CompareMethod.Text) > 0 Then Continue For
                 If InStr(Me.Name1, etx, CompareMethod.Text) > 0 Then Continue For

@@ -128,10 +128,10 @@ Public MustInherit Class clsBasePositionCollection
         Try
             If AktArtSuche Is Nothing Then
                 AktArtSuche = New Quatero.Artikel.Suchen.Suche
-                AktArtSuche.AufrufVonModul = Artikel.Daten.ArtikelSuchenStored.eAufrufModule._ProjektregieAuftrag
+                AktArtSuche.AufrufVonModul = Artikel.Daten.ArtikelSuchenStored.eAufrufModule.Projekt
             End If
             AktArtSuche.HKZ = SuchHKZ
-            AktArtSuche.SuchIndex = Artikel.Daten.ArtikelSuche.SuchIndexe.idxSuchbegriff
+            AktArtSuche.SuchIndex = Artikel.Daten.ArtikelSuche.SuchIndexe.cnstBestellNrSuche
             AktArtSuche.LangTextLesen = True
             AktArtSuche.Suchbegriff = Suchbegriff
             AktArtSuche.Suchart = Suchart
@@ -267,7 +267,7 @@ Public MustInherit Class clsBasePositionCollection
     Protected objItemsSelected1 As clsBasePositionCollection
 
     Protected Overridable Function ValidForSelected1(ByVal P As clsBaseProjektRegiePosition) As Boolean
-        Return P.Zeilentyp <> AuftragPositionsarten.apaRechnungsabschlag
+        Return P.Zeilentyp <> Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag_Rechnungsabschluss
     End Function
 
     ''' <summary>
@@ -448,7 +448,7 @@ Public MustInherit Class clsBasePositionCollection
     ''' </summary>
     Public Shared Function ArtikelUGS_Einfuegen(ByVal ZielCol As IProjektRegiePositionCollection, ByVal AktPosition As clsBaseProjektRegiePosition, ByVal LetztAngelegtePos As clsBaseProjektRegiePosition) As Boolean
         Dim P As New Artikel.Daten.Sätze.ArtikelUGS_Verarbeiten
-        P.LeseArt = Artikel.Daten.Datenhandling_Tools.LeseArt.StatischAufbauRead
+        P.LeseArt = Artikel.Daten.Datenhandling_Tools.LeseArt.Erster
         P.opt_Sortierung = "ID"
         P.UnterArtikelLesen = True
         If P.Lesen("") Then
@@ -462,7 +462,7 @@ Public MustInherit Class clsBasePositionCollection
             End If
 
 
-            P.LeseArt = Artikel.Daten.Datenhandling_Tools.LeseArt.SimpleRead
+            P.LeseArt = Artikel.Daten.Datenhandling_Tools.LeseArt.Naechster
             Do
                 ' The first article fills LetztAngelegtePos in place, and the rest are inserted
                 ' before the position that follows it.
@@ -499,15 +499,15 @@ Public MustInherit Class clsBasePositionCollection
         Dim P As New Artikel.Daten.Sätze.ArtikelUGS_Verarbeiten
         Dim Col As New Collection()
         P.LangTextAusArtikelStammLesen = ArtikelUGS_LangtextVonArtikelLesen
-        P.UnterArtikelLesen = AufrufVonModul = Artikel.Daten.ArtikelSuche.AufrufModul.Projektierung
+        P.UnterArtikelLesen = AufrufVonModul = Artikel.Daten.ArtikelSuche.AufrufModul.Projekt
         P.AufrufVonModul = AufrufVonModul
         P.opt_Sortierung = "ID"
         Dim objP As clsBaseProjektRegiePosition
         If ArtikelUGSID Is Nothing Then
-            P.LeseArt = Artikel.Daten.Datenhandling_Tools.LeseArt.StatischAufbauRead
+            P.LeseArt = Artikel.Daten.Datenhandling_Tools.LeseArt.Erster
             If P.Lesen("") Then
                 Do
-                    P.LeseArt = Artikel.Daten.Datenhandling_Tools.LeseArt.SimpleRead
+                    P.LeseArt = Artikel.Daten.Datenhandling_Tools.LeseArt.Naechster
                     objP = PCol.CreatePosition(False)
                     objP.ReadFromArtikel(P, P.UnterArtikel.colUnterArtikel, P.DateiLinks.colArtikel_Bilder, P.Rohstoffe.colArtikel_Rohstoffe, True, True, True)
                     Col.Add(objP)
@@ -515,7 +515,7 @@ Public MustInherit Class clsBasePositionCollection
                 Loop While P.Lesen("")
             End If
         Else
-            P.LeseArt = Artikel.Daten.Datenhandling_Tools.LeseArt.StatischRunRead
+            P.LeseArt = Artikel.Daten.Datenhandling_Tools.LeseArt.Wahlfrei
             ' Each id is read on its own. Ids that cannot be read are skipped without an error.
             For Each UGSID In ArtikelUGSID
                 P.ID = UGSID

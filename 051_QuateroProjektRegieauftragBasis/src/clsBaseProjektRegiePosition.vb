@@ -346,13 +346,13 @@ Public Class clsBaseProjektRegiePosition
             ' The base VorgangArt is 0. Any value other than 0 or 1 leaves the calling module
             ' unset and only shows a message while a debugger is attached.
             If VorgangArt = 0 Then
-                ArtikelSuche.AufrufVonModul = ArtikelSuchenStored.eAufrufModule.Auftrag
+                ArtikelSuche.AufrufVonModul = ArtikelSuchenStored.eAufrufModule.Projekt
             ElseIf VorgangArt = 1 Then
                 ArtikelSuche.AufrufVonModul = ArtikelSuchenStored.eAufrufModule.Regie
             Else
                 If Debugger.IsAttached Then MsgBox("Ungültige Vorgangart übergeben")
             End If
-            ArtikelSuche.SuchIndex = Quatero.Artikel.Daten.ArtikelSuche.SuchIndexe.HKZBestellnr
+            ArtikelSuche.SuchIndex = Quatero.Artikel.Daten.ArtikelSuche.SuchIndexe.cnstBestellNrSuche
             ArtikelSuche.HKZ = HKZ
             ArtikelSuche.Suchbegriff = BestellNummer
             ArtikelSuche.PreisPerBeruecksichtigen = True
@@ -388,14 +388,14 @@ Public Class clsBaseProjektRegiePosition
         Dim ArtikelSuche As New Suche
         ArtikelSuche.AufrufVonModul = ArtikelSuchenStored.eAufrufModule.Regie
         ArtikelSuche.HKZ = HKZ
-        ArtikelSuche.SuchIndex = Quatero.Artikel.Daten.ArtikelSuche.SuchIndexe.HKZBestellnr
+        ArtikelSuche.SuchIndex = Quatero.Artikel.Daten.ArtikelSuche.SuchIndexe.cnstBestellNrSuche
         ArtikelSuche.LangTextLesen = True
         ArtikelSuche.RohstoffeLesen = True 'Für Listenpreiskalkulation
         ArtikelSuche.MitKupfer = False
         ArtikelSuche.Suchbegriff = BestellNr
         ' A forward search can land on a following record, so a hit counts only when HKZ and order
         ' number match exactly.
-        ArtikelSuche.Suchart = ArtikelSuchenStored.enumSuchRichtung.Vorwaerts
+        ArtikelSuche.Suchart = ArtikelSuchenStored.enumSuchRichtung.Naechster
         ArtikelSuche.PreisPerBeruecksichtigen = True
         ArtikelSuche.StartSatzSuche()
         If ArtikelSuche.ArtikelSatz IsNot Nothing AndAlso ArtikelSuche.AnzahlSaetze > 0 AndAlso _
@@ -1344,7 +1344,7 @@ Public Class clsBaseProjektRegiePosition
     Public Overridable ReadOnly Property ZUGFeRD_Mengeneinheit() As String
         Get
             ' Surcharge lines state their quantity in percent.
-            If Zeilentyp = AuftragPositionsarten.Zuabschlag Then
+            If Zeilentyp = AuftragPositionsarten.Z_Zuschlag Then
                 Return "%"
             Else
                 Return Einheit
@@ -1657,7 +1657,7 @@ Public Class clsBaseProjektRegiePosition
             aGP = GP
 
 
-            clsRundung.RundungsdifferenzAusgleichen(clsRundung.TypRundungsvariante.Arithmetisch, aGP, 2, aMaterialEP, aLohnEP)
+            clsRundung.RundungsdifferenzAusgleichen(clsRundung.TypRundungsvariante.ErstSummierenDannRunden, aGP, 2, aMaterialEP, aLohnEP)
             Return aMaterialEP
         End Get
     End Property
@@ -1705,7 +1705,7 @@ Public Class clsBaseProjektRegiePosition
                 aLohnEP = LohnEP * AktAnzeigeMenge
             Else
                 aLohnEP = UtilDouble.SetNachkomma(LohnEP * AktAnzeigeMenge, 2)
-                clsRundung.RundungsdifferenzAusgleichen(clsRundung.TypRundungsvariante.Arithmetisch, GP, 2, aMaterialEP, aLohnEP)
+                clsRundung.RundungsdifferenzAusgleichen(clsRundung.TypRundungsvariante.ErstSummierenDannRunden, GP, 2, aMaterialEP, aLohnEP)
             End If
 
             Return aLohnEP
@@ -1830,11 +1830,11 @@ Public Class clsBaseProjektRegiePosition
             ' out.
             Return (AktAnzeigeMenge <> 0 OrElse IsHierarchiestufe) AndAlso Not IgnorierenAuchGeerbt() AndAlso Not AlternativAuchGeerbt() _
              AndAlso Not EventualAuchGeerbt() AndAlso
-             (Zeilentyp = AuftragPositionsarten.PositionsartVerkauf OrElse _
+             (Zeilentyp = AuftragPositionsarten.Z_Pos OrElse _
                                                     (Zeilentyp <> AuftragPositionsarten.PositionsartFreieCheckposition AndAlso _
                                                      Zeilentyp <> AuftragPositionsarten.Zusatztext AndAlso _
                                                      Zeilentyp <> AuftragPositionsarten.Listenkopf AndAlso _
-                                                     Zeilentyp <> AuftragPositionsarten.FreierText AndAlso _
+                                                     Zeilentyp <> AuftragPositionsarten.Z_Textbaustein AndAlso _
                                                      Zeilentyp <> AuftragPositionsarten.PositionsartVonBis)) AndAlso _
                                     (Not IsPaketPos OrElse IsPaketAnfang)
         Catch ex As Exception
@@ -1893,7 +1893,7 @@ Public Class clsBaseProjektRegiePosition
     Public Sub SetEingrenzungPositionen(ByVal Markieren As Boolean)
         ' Only from-to and surcharge lines carry a range. Marking and clearing apply to their from
         ' and to lines, whichever of them is set.
-        If Zeilentyp = AuftragPositionsarten.PositionsartVonBis OrElse Zeilentyp = AuftragPositionsarten.Zuabschlag Then
+        If Zeilentyp = AuftragPositionsarten.PositionsartVonBis OrElse Zeilentyp = AuftragPositionsarten.Z_Zuschlag Then
             If VonPosition IsNot Nothing Then VonPosition.IsEingrenzungPosition = Markieren
             If BisPosition IsNot Nothing Then BisPosition.IsEingrenzungPosition = Markieren
         End If
@@ -2013,7 +2013,7 @@ Public Class clsBaseProjektRegiePosition
             Else
                 ' Lines with sub positions get no product or labour data. External service lines
                 ' get an empty EXTERNAL_SERVICE element instead.
-                If Zeilentyp = AuftragPositionsarten.PositionsartFremdleistung Then
+                If Zeilentyp = AuftragPositionsarten.Z_Fremdleistung Then
                     EXTERNAL_SERVICE = ZielDoc.CreateElement("EXTERNAL_SERVICE")
                     POSITION.AppendChild(EXTERNAL_SERVICE)
                 Else 'Kein UnterArtikel => Lohnart übertragen

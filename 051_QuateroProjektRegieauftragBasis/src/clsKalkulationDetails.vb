@@ -1676,34 +1676,34 @@ Imports Quatero.Basis.Datentypen
     ''' </summary>
     Public Property RechnungMitMehrwertsteuer As Boolean
         Get
-            Return (MWSTArt = evrovanProjektauftrag.RechnungsartZahlungsart.RechnungMitMehrwertsteuer)
+            Return (MWSTArt = evrovanProjektauftrag.TypMWSTArt.RechnungMitMehrwertsteuer)
         End Get
         Set(value As Boolean)
-            MWSTArt = evrovanProjektauftrag.RechnungsartZahlungsart.RechnungMitMehrwertsteuer
+            MWSTArt = evrovanProjektauftrag.TypMWSTArt.RechnungMitMehrwertsteuer
         End Set
     End Property
     Public Property RechnungOhneMehrwertsteuer As Boolean
         Get
-            Return (MWSTArt = evrovanProjektauftrag.RechnungsartZahlungsart.RechnungOhneMehrwertsteuer)
+            Return (MWSTArt = evrovanProjektauftrag.TypMWSTArt.RechnungOhneMehrwertsteuer)
         End Get
         Set(value As Boolean)
-            MWSTArt = evrovanProjektauftrag.RechnungsartZahlungsart.RechnungOhneMehrwertsteuer
+            MWSTArt = evrovanProjektauftrag.TypMWSTArt.RechnungOhneMehrwertsteuer
         End Set
     End Property
     Public Property RechnungParagraph13 As Boolean
         Get
-            Return (MWSTArt = evrovanProjektauftrag.RechnungsartZahlungsart.RechnungParagraph13)
+            Return (MWSTArt = evrovanProjektauftrag.TypMWSTArt.RechnungParagraph13)
         End Get
         Set(value As Boolean)
-            MWSTArt = evrovanProjektauftrag.RechnungsartZahlungsart.RechnungParagraph13
+            MWSTArt = evrovanProjektauftrag.TypMWSTArt.RechnungParagraph13
         End Set
     End Property
     Public Property RechnungInclMehrwertsteuer As Boolean
         Get
-            Return (MWSTArt = evrovanProjektauftrag.RechnungsartZahlungsart.RechnungInclMehrwertsteuer)
+            Return (MWSTArt = evrovanProjektauftrag.TypMWSTArt.RechnungInclMehrwertsteuer)
         End Get
         Set(value As Boolean)
-            MWSTArt = evrovanProjektauftrag.RechnungsartZahlungsart.RechnungInclMehrwertsteuer
+            MWSTArt = evrovanProjektauftrag.TypMWSTArt.RechnungInclMehrwertsteuer
         End Set
     End Property
 

@@ -35,12 +35,12 @@ Public Class clsMobileOfferVerarbeitung
     Public Overloads Function ArtikelBestellNrSuchen(ByVal HKZ As String, ByVal BestNr As String, ByVal LangtextLesen As Boolean, ByVal AlleHKZFallsNichtGefunden As Boolean, ByVal RohstoffeKalkulieren As Boolean, Optional ByRef ColUArtikel As Collection = Nothing, Optional ByRef ColDateilinks As Collection = Nothing, Optional ByRef ColDELNotierungen As Collection = Nothing) As Artikel.Daten.Sätze.ArtikelSuchSatz
         ' The Suche object is reused across calls, so every criterion is reassigned each time.
         If AktArtSuche Is Nothing Then AktArtSuche = New Quatero.Artikel.Suchen.Suche
-        AktArtSuche.AufrufVonModul = Quatero.Artikel.Daten.ArtikelSuchenStored.eAufrufModule.Auftrag
+        AktArtSuche.AufrufVonModul = Quatero.Artikel.Daten.ArtikelSuchenStored.eAufrufModule.Projekt
         AktArtSuche.HKZ = HKZ
-        AktArtSuche.SuchIndex = Quatero.Artikel.Daten.ArtikelSuche.SuchIndexe.BestellNr
+        AktArtSuche.SuchIndex = Quatero.Artikel.Daten.ArtikelSuche.SuchIndexe.cnstBestellNrSuche
         AktArtSuche.LangTextLesen = LangtextLesen
         AktArtSuche.Suchbegriff = BestNr.Trim
-        AktArtSuche.Suchart = Quatero.Artikel.Daten.ArtikelSuchenStored.enumSuchRichtung.vonBis
+        AktArtSuche.Suchart = Quatero.Artikel.Daten.ArtikelSuchenStored.enumSuchRichtung.Naechster
         AktArtSuche.PreisPerBeruecksichtigen = True
         AktArtSuche.RohstoffeLesen = True
         AktArtSuche.MitKupfer = Not RohstoffeKalkulieren

@@ -147,9 +147,9 @@ Public Class clsOPDPosition
                                                   AlleHKZFallsNichtGefunden As Boolean, Preisgruppe As String) As ArtikelSuchSatz
         Dim objSuche As New Suche
         With objSuche
-            .AufrufVonModul = Artikel.Daten.ArtikelSuchenStored.eAufrufModule.Direkt
+            .AufrufVonModul = Artikel.Daten.ArtikelSuchenStored.eAufrufModule.Projekt
             .HKZ = HKZ
-            .SuchIndex = Artikel.Daten.ArtikelSuche.SuchIndexe.DHBestellNr
+            .SuchIndex = Artikel.Daten.ArtikelSuche.SuchIndexe.cnstBestellNrSuche
             .LangTextLesen = LangtextLesen
             .Suchbegriff = BestNr.Trim
             .Suchart = Artikel.Daten.ArtikelSuchenStored.enumSuchRichtung.Exakt

@@ -706,7 +706,7 @@ Public Class clsOpenProjectDataVerarbeitung
             ' receives IsPublic below.
             NeuePos = Me.objZielCol.CreatePosition(False)
         Else
-            NeuePos = New clsOPDPosition(Nothing, 1, Nothing)
+            NeuePos = New clsOPDPosition(Nothing, 1, "")
         End If
         For Each PosEigenschaft As System.Xml.XmlNode In PositionNode.ChildNodes
             Select Case PosEigenschaft.Name
@@ -729,7 +729,7 @@ Public Class clsOpenProjectDataVerarbeitung
                     ' intHStufe is overwritten by every child, so the level returned by the last
                     ' nested POSITION is what counts.
                     intHStufe = VerarbeiteNode(ResultCol, PosEigenschaft, NeuePos, AktHStufe + 1)
-                    If NeuePos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Normalposition Then
+                    If NeuePos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Pos Then
                         ' Row type from the depth gained below this node. With AktHStufe 0 and a
                         ' child returning 2, (2 - 0 - 1) * 10 = 10; a child returning 1 gives 0.
                         ' Only a position still typed Normalposition is changed.
@@ -1152,7 +1152,7 @@ Public Class clsOpenProjectDataVerarbeitung
         ' Each call exports a run of positions with their descendants and returns the last one
         ' exported. The loop continues after it, and Nothing ends the export.
         Do While intCountExport < ExportPosCol.Count
-            ExportPos = Me.ExportPosition(ExportPosCol.ElementAt(intCountExport), tmpRootNode, evrovanProjektauftrag.AuftragPositionsarten.Normalposition, ExportPosCol, KurztextExportieren, LangtextExportieren, "")
+            ExportPos = Me.ExportPosition(ExportPosCol.ElementAt(intCountExport), tmpRootNode, evrovanProjektauftrag.AuftragPositionsarten.Z_Pos, ExportPosCol, KurztextExportieren, LangtextExportieren, "")
             If Not ExportPos Is Nothing Then
                 intCountExport = ExportPosCol.IndexOf(ExportPos) + 1
             Else : Exit Do

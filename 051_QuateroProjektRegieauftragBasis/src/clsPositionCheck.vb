@@ -68,43 +68,43 @@ Public Class clsPositionCheck
     End Property
 
     Public Function ZeilenTyp_Textbaustein() As Boolean
-        Return intAktZeilentyp = evrovanProjektauftrag.AB_ZeilenTypen.cTextBaustein
+        Return intAktZeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Textbaustein
     End Function
 
     Public Function ZeilenTyp_Stundenlohn() As Boolean
-        Return intAktZeilentyp = evrovanProjektauftrag.AB_ZeilenTypen.cStundenlohn
+        Return intAktZeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_StundenLohn
     End Function
 
     Public Function ZeilenTyp_Zwischensumme() As Boolean
-        Return intAktZeilentyp = evrovanProjektauftrag.AB_ZeilenTypen.cZW
+        Return intAktZeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme
     End Function
 
     Public Function ZeilenTyp_Zuschlag() As Boolean
-        Return intAktZeilentyp = evrovanProjektauftrag.AB_ZeilenTypen.cZuschlag
+        Return intAktZeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag
     End Function
 
     Public Function ZeilenTyp_EUR_Zuschlag() As Boolean
-        Return intAktZeilentyp = evrovanProjektauftrag.AB_ZeilenTypen.cEURZuschlag
+        Return intAktZeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_EUR_Zuschlag
     End Function
 
     Public Function ZeilenTyp_Leerzeile() As Boolean
-        Return intAktZeilentyp = evrovanProjektauftrag.AB_ZeilenTypen.cLeerzeile
+        Return intAktZeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Leerzeilen
     End Function
 
     Public Function ZeilenTyp_Seitenumbruch() As Boolean
-        Return intAktZeilentyp = evrovanProjektauftrag.AB_ZeilenTypen.cSeitenumbruch
+        Return intAktZeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Seitenvorschub
     End Function
 
     Public Function ZeilenTyp_Sonderleistung() As Boolean
-        Return intAktZeilentyp = evrovanProjektauftrag.AB_ZeilenTypen.cSonderleistung
+        Return intAktZeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Fremdleistung
     End Function
 
     Public Function ZeilenTyp_Position() As Boolean
-        Return intAktZeilentyp = evrovanProjektauftrag.AB_ZeilenTypen.cPosition
+        Return intAktZeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Pos
     End Function
 
     Public Function ZeilenTyp_Hierarchiestufe() As Boolean
-        Return evrovanProjektauftrag.HierarchieHöher(intAktZeilentyp, evrovanProjektauftrag.AB_ZeilenTypen.cPosition)
+        Return evrovanProjektauftrag.HierarchieHöher(intAktZeilentyp, evrovanProjektauftrag.AuftragPositionsarten.Z_Pos)
     End Function
 
     Public Function GetZeilenTyp() As Short
@@ -148,7 +148,7 @@ Public Class clsPositionCheck
             strParentLfdNummer(8) = LfdNummer
         Else
             ' The record takes the current line's own A and V flags, not the inherited ones.
-            If evrovanProjektauftrag.HierarchieHöher(ZeilenTyp, evrovanProjektauftrag.AB_ZeilenTypen.cPosition) Then
+            If evrovanProjektauftrag.HierarchieHöher(ZeilenTyp, evrovanProjektauftrag.AuftragPositionsarten.Z_Pos) Then
                 objColHStufen.Add(New clsPositionCheckHInfo(intAktLevel, AktAlternativ(), AktEventual(), LfdNummer))
             End If
         End If
@@ -327,11 +327,11 @@ Public Class clsPositionCheck
     Public Function PaketEinzelpreiseDrucken() As Boolean
         ' Both bits must be set in the package start's Kennung. After the package is left, that
         ' Kennung is 0, so the result is False.
-        Return (intKennung(cIdxPaket) And evrovanProjektauftrag.AB_Position.cEinzelPreisDrucken) <> 0 And (intKennung(cIdxPaket) And evrovanProjektauftrag.AB_Position.cGesamtMengenpreisDrucken) <> 0
+        Return (intKennung(cIdxPaket) And evrovanProjektauftrag.TypEvrovanPositionKennung.PaketAnfang) <> 0 And (intKennung(cIdxPaket) And evrovanProjektauftrag.TypEvrovanPositionKennung.PaketMitDetails) <> 0
     End Function
 
     Public Function PaketOhneEinzelartikel() As Boolean
-        Return (intKennung(cIdxPaket) And evrovanProjektauftrag.AB_Position.cEinzelPreisDrucken) <> 0 And (intKennung(cIdxPaket) And evrovanProjektauftrag.AB_Position.cAlsLastenheft) <> 0
+        Return (intKennung(cIdxPaket) And evrovanProjektauftrag.TypEvrovanPositionKennung.PaketAnfang) <> 0 And (intKennung(cIdxPaket) And evrovanProjektauftrag.TypEvrovanPositionKennung.PaketOhneEinzelartikel) <> 0
     End Function
 
     Public Function AktAlternativ() As Boolean

@@ -39,7 +39,7 @@ Public Class clsUGLImportExportModel
             ' local program path.
             Dim tmp = RegistryStr.GetSetting(RegistrySection.Pfade, "GC_UGL_Pfad", "nix")
             If tmp = "nix" Then
-                tmp = ProgPfad.LokalerPfad & "Upload"
+                tmp = App.ProgPfad.LokalerPfad & "Upload"
             End If
             Return tmp
         End Get
@@ -57,7 +57,7 @@ Public Class clsUGLImportExportModel
             ' Same sentinel as the upload path. This default ends with a path separator.
             Dim tmp = RegistryStr.GetSetting(RegistrySection.Pfade, "GC_UGL_Pfad_Down", "nix")
             If tmp = "nix" Then
-                tmp = ProgPfad.LokalerPfad & "Download\"
+                tmp = App.ProgPfad.LokalerPfad & "Download\"
             End If
             Return tmp
         End Get
@@ -790,7 +790,7 @@ Public Class clsUGLImportExportModel
         Me.objDTLaumEND.Clear()
         ' The detected encoding is tried first, with code page 850 as the fallback. If the
         ' first line does not parse, the file is read again as UTF-16.
-        Enc = UtilString.GetFileEncoding(FileName, Encoding.GetEncoding(850))
+        Enc = UtilString.GetFileEncoding(FileName, False, Encoding.GetEncoding(850))
         ' FileStream opened with only a FileMode requests read and write access. The file must
         ' be writable, and a second open of the same file fails while this one is open.
         objFSDatei = New FileStream(FileName, FileMode.Open)
@@ -915,9 +915,9 @@ Public Class clsUGLImportExportModel
     ''' Speichert Kopf, Adresse, Positionen, Texte und Endsatz in der Datenbank.
     ''' </summary>
     Public Sub SaveToDB()
-        ' NurVorschlag False makes NeueNummer take a number from the Laum range rather than
+        ' NurVorschlag False makes NeueNummer take a number from the Online range (UGL exchange) rather than
         ' only propose one.
-        Dim NK As New Nummernkreise(Nummernkreise.Beleg.Laum)
+        Dim NK As New Nummernkreise(Nummernkreise.Beleg.Online)
         NK.NurVorschlag = False
         Dim NeueNr As String = CStr(NK.NeueNummer)
         If Me.objDTLaumKopf IsNot Nothing Then

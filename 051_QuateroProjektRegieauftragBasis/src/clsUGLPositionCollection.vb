@@ -75,7 +75,7 @@ Public Class clsUGLPositionCollection
             Next
             If Not blnDopp Then
                 ' Unterposition ist noch nicht vorhanden, alle Unterpositionen eintragen
-                If Pos.HatUnterPos AndAlso ParentUGLImportExport.OptionenModel.UnterposAusgeben <> eUnterpos.Nein Then
+                If Pos.HatUnterPos AndAlso ParentUGLImportExport.OptionenModel.UnterposAusgeben <> clsUGSExportOptionen.TypUGSExportOption.Nie Then
                     For Each UPos As clsBaseProjektRegiePosition In Pos.Unterpositionen.Items
                         PosFinalCol.Add(UPos)
                     Next

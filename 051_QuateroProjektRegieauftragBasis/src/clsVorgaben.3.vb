@@ -270,18 +270,18 @@ Partial Public Class clsVorgaben
             Dim strReturn As String
 
             strReturn = "Auftrag_"
-            If AuftragStatus = TypAuftragStatus.Abschlag Then
+            If AuftragStatus = TypAuftragStatus.StatusAbschlagRechnung Then
                 strReturn = strReturn & "Abschlag_"
             End If
 
             Select Case MWStArtWert
-                Case MWStArt.Mit
+                Case TypMWSTArt.RechnungMitMehrwertsteuer
                     Return Quatero.Basis.Vorgaben.VorgabeStr.GetVorgabewert(strReturn & "GegenKontoMitMwst", "")
-                Case MWStArt.BruttoInkl
+                Case TypMWSTArt.RechnungInclMehrwertsteuer
                     Return Quatero.Basis.Vorgaben.VorgabeStr.GetVorgabewert(strReturn & "GegenKontoInclMWSt", "")
-                Case MWStArt.Ohne
+                Case TypMWSTArt.RechnungOhneMehrwertsteuer
                     Return Quatero.Basis.Vorgaben.VorgabeStr.GetVorgabewert(strReturn & "GegenKontoOhneMWSt", "")
-                Case MWStArt.Para13b
+                Case TypMWSTArt.RechnungParagraph13
                     Return Quatero.Basis.Vorgaben.VorgabeStr.GetVorgabewert(strReturn & "GegenKontoPara13b", "")
                 ' A VAT type outside the four listed gives an empty account.
                 Case Else

@@ -40,7 +40,7 @@ Partial Public Class clsVorgaben
         Get
             ' Created once and then returned as the same instance on every later read.
             If objListePositionenKopieroptionen Is Nothing Then
-                objListePositionenKopieroptionen = New clsPositionKopieroptionen()
+                objListePositionenKopieroptionen = New clsPositionKopieroptionen("AUFTR_")
             End If
             Return objListePositionenKopieroptionen
         End Get
@@ -236,7 +236,7 @@ Partial Public Class clsVorgaben
                 Return False
             End If
             Select Case AktZeilenTyp
-                Case evrovanProjektauftrag.AuftragPositionsarten.LosTitel, evrovanProjektauftrag.AuftragPositionsarten.Langtext, evrovanProjektauftrag.AuftragPositionsarten.Standart ' für Titel und Standard
+                Case evrovanProjektauftrag.AuftragPositionsarten.Z_Titel, evrovanProjektauftrag.AuftragPositionsarten.Z_Textbaustein, evrovanProjektauftrag.AuftragPositionsarten.Z_Pos ' für Titel und Standard
                     Return True
             End Select
             Return False

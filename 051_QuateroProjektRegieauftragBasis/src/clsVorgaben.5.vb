@@ -21,7 +21,7 @@ Partial Public Class clsVorgaben
             ' The getter and setter repeat the same status-to-setting mapping. A status added to
             ' one must be added to the other, or reads and writes will address different keys.
             Select Case FuerStatus
-                Case evrovanProjektauftrag.TypAuftragStatus.Arbeitsauftrag
+                Case evrovanProjektauftrag.TypAuftragStatus.RegieArbeitsauftrag
                     ' The Is Nothing check creates each setting object and adds it to
                     ' objColVorgabeObjekte only once, whether get or set touches it first.
                     If objREGIE_MinutenProArbeitswertArbeitsauftrag Is Nothing Then
@@ -29,13 +29,13 @@ Partial Public Class clsVorgaben
                         objColVorgabeObjekte.Add(objREGIE_MinutenProArbeitswertArbeitsauftrag)
                     End If
                     objIntVorgabe = objREGIE_MinutenProArbeitswertArbeitsauftrag
-                Case evrovanProjektauftrag.TypAuftragStatus.Wartungsauftrag
+                Case evrovanProjektauftrag.TypAuftragStatus.RegieWartungsauftrag
                     If objREGIE_MinutenProArbeitswertWartungsauftrag Is Nothing Then
                         objREGIE_MinutenProArbeitswertWartungsauftrag = New Vorgaben.VorgabeInt("Regie_KDW_AW_Taktung", 0, False)
                         objColVorgabeObjekte.Add(objREGIE_MinutenProArbeitswertWartungsauftrag)
                     End If
                     objIntVorgabe = objREGIE_MinutenProArbeitswertWartungsauftrag
-                Case evrovanProjektauftrag.TypAuftragStatus.Wartungsrechnung
+                Case evrovanProjektauftrag.TypAuftragStatus.RegieWartungsrechnung
                     If objREGIE_MinutenProArbeitswertWartungsrechnung Is Nothing Then
                         objREGIE_MinutenProArbeitswertWartungsrechnung = New Vorgaben.VorgabeInt("Regie_FKT_AW_Taktung", 0, False)
                         objColVorgabeObjekte.Add(objREGIE_MinutenProArbeitswertWartungsrechnung)
@@ -56,19 +56,19 @@ Partial Public Class clsVorgaben
         Set(value As Integer)
             Dim objIntVorgabe As Vorgaben.VorgabeInt = Nothing
             Select Case FuerStatus
-                Case evrovanProjektauftrag.TypAuftragStatus.Arbeitsauftrag
+                Case evrovanProjektauftrag.TypAuftragStatus.RegieArbeitsauftrag
                     If objREGIE_MinutenProArbeitswertArbeitsauftrag Is Nothing Then
                         objREGIE_MinutenProArbeitswertArbeitsauftrag = New Vorgaben.VorgabeInt("Regie_KDA_AW_Taktung", 0, False)
                         objColVorgabeObjekte.Add(objREGIE_MinutenProArbeitswertArbeitsauftrag)
                     End If
                     objIntVorgabe = objREGIE_MinutenProArbeitswertArbeitsauftrag
-                Case evrovanProjektauftrag.TypAuftragStatus.Wartungsauftrag
+                Case evrovanProjektauftrag.TypAuftragStatus.RegieWartungsauftrag
                     If objREGIE_MinutenProArbeitswertWartungsauftrag Is Nothing Then
                         objREGIE_MinutenProArbeitswertWartungsauftrag = New Vorgaben.VorgabeInt("Regie_KDW_AW_Taktung", 0, False)
                         objColVorgabeObjekte.Add(objREGIE_MinutenProArbeitswertWartungsauftrag)
                     End If
                     objIntVorgabe = objREGIE_MinutenProArbeitswertWartungsauftrag
-                Case evrovanProjektauftrag.TypAuftragStatus.Wartungsrechnung
+                Case evrovanProjektauftrag.TypAuftragStatus.RegieWartungsrechnung
                     If objREGIE_MinutenProArbeitswertWartungsrechnung Is Nothing Then
                         objREGIE_MinutenProArbeitswertWartungsrechnung = New Vorgaben.VorgabeInt("Regie_FKT_AW_Taktung", 0, False)
                         objColVorgabeObjekte.Add(objREGIE_MinutenProArbeitswertWartungsrechnung)

@@ -48,7 +48,7 @@ Partial Class BarcodeScan
         Me.btnScanStart.Location = New System.Drawing.Point(538, 19)
         Me.btnScanStart.Name = "btnScanStart"
         Me.btnScanStart.Size = New System.Drawing.Size(125, 33)
-        Me.btnScanStart.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.MiddleIconTop
+        Me.btnScanStart.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnScanStart.EvrovanClickOnEnter = False
         Me.btnScanStart.EvrovanImageKey = Nothing
         Me.btnScanStart.TabIndex = 0
@@ -93,7 +93,7 @@ Partial Class BarcodeScan
         Me.dtpBelegDatum.Location = New System.Drawing.Point(86, 64)
         Me.dtpBelegDatum.Name = "dtpBelegDatum"
         Me.dtpBelegDatum.Size = New System.Drawing.Size(116, 20)
-        Me.dtpBelegDatum.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Day
+        Me.dtpBelegDatum.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Tag
         Me.dtpBelegDatum.TabIndex = 44
         Me.dtpBelegDatum.Tag = "BelegdatumFelder"
         Me.dtpBelegDatum.Value = New Date(2010, 10, 20, 0, 0, 0, 0)
@@ -116,7 +116,7 @@ Partial Class BarcodeScan
         Me.btnPostboxEinlesen.Location = New System.Drawing.Point(538, 58)
         Me.btnPostboxEinlesen.Name = "btnPostboxEinlesen"
         Me.btnPostboxEinlesen.Size = New System.Drawing.Size(125, 33)
-        Me.btnPostboxEinlesen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.MiddleIconTop
+        Me.btnPostboxEinlesen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPostboxEinlesen.EvrovanClickOnEnter = False
         Me.btnPostboxEinlesen.EvrovanImageKey = Nothing
         Me.btnPostboxEinlesen.TabIndex = 4
@@ -147,7 +147,7 @@ Partial Class BarcodeScan
         Me.btnScannerAuswahl.Location = New System.Drawing.Point(16, 24)
         Me.btnScannerAuswahl.Name = "btnScannerAuswahl"
         Me.btnScannerAuswahl.Size = New System.Drawing.Size(176, 23)
-        Me.btnScannerAuswahl.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.MiddleIconTop
+        Me.btnScannerAuswahl.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnScannerAuswahl.EvrovanClickOnEnter = False
         Me.btnScannerAuswahl.EvrovanImageKey = Nothing
         Me.btnScannerAuswahl.TabIndex = 1
@@ -218,7 +218,7 @@ Partial Class BarcodeScan
         Me.btnArchivieren.Location = New System.Drawing.Point(538, 222)
         Me.btnArchivieren.Name = "btnArchivieren"
         Me.btnArchivieren.Size = New System.Drawing.Size(128, 33)
-        Me.btnArchivieren.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.MiddleIconTop
+        Me.btnArchivieren.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnArchivieren.EvrovanClickOnEnter = False
         Me.btnArchivieren.EvrovanImageKey = Nothing
         Me.btnArchivieren.TabIndex = 1
@@ -246,7 +246,7 @@ Partial Class BarcodeScan
         Me.grdData.EvrovanDGVColsNotInvisible = Nothing
         Me.grdData.EvrovanDGVEditColumns = Nothing
         Me.grdData.EvrovanDGVRegistryKey = ""
-        Me.grdData.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.LoadOnly
+        Me.grdData.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdData.EvrovanDGVStyle = True
         Me.grdData.TabIndex = 0
         '
@@ -270,7 +270,7 @@ Partial Class BarcodeScan
         Me.Name = "BarcodeScan"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.Location
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPosition
         Me.Tag = "BelegdatumFelder"
         Me.Text = "Barcode - Dokumentenarchivierung"
         Me.GroupBox1.ResumeLayout(False)

@@ -507,7 +507,7 @@ Public Class BarcodeScan : Inherits Basis.Forms.EvrovanForm
     End Function
 
     Private Sub popUp_AdresseZuordnen(sender As Object, e As EventArgs)
-        Dim gefundeneAdresse = Adresse.Suchen(AdrGruppe.Adressen)
+        Dim gefundeneAdresse = Adresse.Suchen(AdrGruppe.Kunde)
         If gefundeneAdresse IsNot Nothing Then
             If grdData.SelectedRows.Count > 0 Then
                 Dim menu = TryCast(sender, ToolStripMenuItem)

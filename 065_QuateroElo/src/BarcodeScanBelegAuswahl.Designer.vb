@@ -98,7 +98,7 @@ Partial Class BarcodeScanBelegAuswahl
         Me.Name = "BarcodeScanBelegAuswahl"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.Default
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.Text = "Für das Projekt gibt es mehrere Belege..."
         Me.TopMost = True
         Me.GroupBox1.ResumeLayout(False)

@@ -112,7 +112,7 @@ Partial Class ELODokumentAuswahl
 		Me.Name = "ELODokumentAuswahl"
 		Me.EvrovanFormBackupLeft = 15
 		Me.EvrovanFormBackupTop = 15
-		Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.PositionOnly
+		Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPosition
 		Me.Text = "ELO Dokumente zur Verschlagwortung gefunden..."
 		Me.TopMost = True
 		Me.GroupBox1.ResumeLayout(False)

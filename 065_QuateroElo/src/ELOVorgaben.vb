@@ -1,7 +1,7 @@
 Imports Quatero.Basis.Datentypen
 Imports Quatero.Basis.Vorgaben
 Imports Quatero.Basis.Registry
-Imports ELO
+Imports Quatero.Elo.ELO
 
 ''' <summary>
 ''' Settings under RegistrySection.SectionELODok come from the registry; the Vorgabe calls read

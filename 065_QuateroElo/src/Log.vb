@@ -68,6 +68,7 @@ Public Class Log
 		GetTreePath
 		UpdateDocument
 		GetObjAttribKey
+		GetObjAttrib
 	End Enum
 
 #End Region

@@ -11,8 +11,16 @@ Public MustInherit Class clsBaseDatenhandling
     Public Event PropertyChangedEvent As ComponentModel.PropertyChangedEventHandler Implements ComponentModel.INotifyPropertyChanged.PropertyChanged
 
     ''' <summary>Reports a changed property to the bound views.</summary>
-    Public Overridable Sub PropertyChanged(ByVal Name As String)
+    Public Overridable Overloads Sub PropertyChanged(ByVal Name As String)
         RaiseEvent PropertyChangedEvent(Me, New ComponentModel.PropertyChangedEventArgs(Name))
+    End Sub
+
+    ''' <summary>
+    ''' Reports a changed property. SetDirty tells whether the change is an edit of the record;
+    ''' classes that track changes override this overload, the base only reports.
+    ''' </summary>
+    Public Overridable Overloads Sub PropertyChanged(ByVal Name As String, ByVal SetDirty As Boolean)
+        PropertyChanged(Name)
     End Sub
 
     ''' <summary>Reports every public property as changed.</summary>
@@ -48,6 +56,28 @@ Public MustInherit Class clsBaseDatenhandling
         Dim T As Type = P.PropertyType
         Return T.IsPrimitive OrElse T.IsEnum OrElse T Is GetType(String) OrElse T Is GetType(Date) OrElse T Is GetType(Decimal)
     End Function
+
+    ''' <summary>Writes Wert as element Name under DestNode, as clsXMLObjectPropertyConnector does.</summary>
+    Public Sub WertInXMLNode(ByVal DestNode As XmlNode, ByVal Wert As String, ByVal Name As String, ByVal NurErzeugenWennBelegt As Boolean)
+        XMLWriter.WertInXMLNode(DestNode, Wert, Name, NurErzeugenWennBelegt)
+    End Sub
+    Public Sub WertInXMLNode(ByVal DestNode As XmlNode, ByVal Wert As Double, ByVal Name As String, ByVal NurErzeugenWennBelegt As Boolean)
+        XMLWriter.WertInXMLNode(DestNode, Wert, Name, NurErzeugenWennBelegt)
+    End Sub
+    Public Sub WertInXMLNode(ByVal DestNode As XmlNode, ByVal Wert As Long, ByVal Name As String, ByVal NurErzeugenWennBelegt As Boolean)
+        XMLWriter.WertInXMLNode(DestNode, Wert, Name, NurErzeugenWennBelegt)
+    End Sub
+    Public Sub WertInXMLNode(ByVal DestNode As XmlNode, ByVal Wert As Integer, ByVal Name As String, ByVal NurErzeugenWennBelegt As Boolean)
+        XMLWriter.WertInXMLNode(DestNode, Wert, Name, NurErzeugenWennBelegt)
+    End Sub
+    Public Sub WertInXMLNode(ByVal DestNode As XmlNode, ByVal Wert As DateTime, ByVal Name As String, ByVal NurErzeugenWennBelegt As Boolean)
+        XMLWriter.WertInXMLNode(DestNode, Wert, Name, NurErzeugenWennBelegt)
+    End Sub
+    Private ReadOnly Property XMLWriter As clsXMLObjectPropertyConnector
+        Get
+            Return New clsXMLObjectPropertyConnector(Me, "")
+        End Get
+    End Property
 
     ''' <summary>Writes the export definition's values into Ziel.</summary>
     Public Overridable Sub CopyTo(ByVal Ziel As XmlNode)

@@ -8,7 +8,30 @@ Public MustInherit Class clsBasePosition
     Inherits clsBaseDatenhandling
     Implements IDropablePosition
 
-    Friend objRow As DataRow
+    Public objRow As DataRow
+
+    ''' <summary>Backing field of Selected1; derived classes write it directly to set a child without its setter.</summary>
+    Protected Friend blnSelected1 As Boolean
+    Public Overridable Property Selected1 As Boolean
+        Get
+            Return blnSelected1
+        End Get
+        Set(ByVal value As Boolean)
+            blnSelected1 = value
+        End Set
+    End Property
+
+    Public Overridable Property Selected As Boolean
+    ''' <summary>Free slot for the caller's own data about the position (options, a link to its copy).</summary>
+    Public Overridable Property Tag As Object
+    ''' <summary>The position is the one being edited; the WPF controls offer their edit helpers only then.</summary>
+    Public Overridable Property PositionGewaehlt As Boolean
+
+    Public Overridable ReadOnly Property IsHierarchiestufe As Boolean
+        Get
+            Return False
+        End Get
+    End Property
 
     Public Overridable Property LfdNummer As String Implements IDropablePosition.LfdNummer
     Public Overridable Property PrevPosition As clsBasePosition

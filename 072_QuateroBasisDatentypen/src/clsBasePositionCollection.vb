@@ -123,6 +123,11 @@ Public MustInherit Class clsBasePositionCollection
         End If
     End Sub
 
+    ''' <summary>The position at the 0-based index I, as Item gives it.</summary>
+    Public Function ElementAt(ByVal I As Integer) As clsBasePosition
+        Return Item(I)
+    End Function
+
     Public Function IndexOf(ByVal H As clsBasePosition) As Integer
         Return Items.IndexOf(H)
     End Function

@@ -208,7 +208,7 @@ Public Class MercedesLiveDataAPI
             ' request and parsing did not throw.
             Dim vBody As String = $"grant_type=refresh_token&refresh_token={_strRefTok}"
             ' Client credentials go as HTTP Basic auth: Base64 of "ClientID:ClientSec".
-            Dim authorizationEncoded64 As String = Convert.ToBase64String(Encoding.UTF8.GetBytes($"{ClientID}:{ClientSec}"))
+            Dim authorizationEncoded64 As String = System.Convert.ToBase64String(Encoding.UTF8.GetBytes($"{ClientID}:{ClientSec}"))
             Dim vAuthorization = $"Authorization: Basic {authorizationEncoded64}"
             With wc
                 .Headers.Add(vAuthorization)
@@ -336,7 +336,7 @@ Public Class MercedesLiveDataAPI
                 Dim strAddress As String = "https://api.secure.mercedes-benz.com/oidc10/auth/oauth/v2/token"
                 Dim strBody As String =
                         $"grant_type=authorization_code&code={strCode}&redirect_uri={Uri.UnescapeDataString(strRedirectURI)}"
-                Dim authorizationEncoded64 As String = Convert.ToBase64String(Encoding.UTF8.GetBytes($"{ClientID}:{ClientSec}"))
+                Dim authorizationEncoded64 As String = System.Convert.ToBase64String(Encoding.UTF8.GetBytes($"{ClientID}:{ClientSec}"))
                 Dim vAuthorization = $"Authorization: Basic {authorizationEncoded64}"
 
                 Dim strResult As String = ""

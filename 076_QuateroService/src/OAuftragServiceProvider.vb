@@ -102,7 +102,7 @@ Public Class OAuftragServiceProvider
         Log("Initialisiere temporären Pfad...")
         ' Every upload type writes its JSON and zip files into this folder, under a fixed name
         ' per type.
-        _FilesTempPath = UtilString.BackslashAnhängen(ProgPfad.LokalerPfad) & "StammdatenUploadTmp\"
+        _FilesTempPath = UtilString.BackslashAnhängen(App.ProgPfad.LokalerPfad) & "StammdatenUploadTmp\"
         Log($"Temporärer Pfad: '{_FilesTempPath}'")
         If Not Directory.Exists(_FilesTempPath) Then
             Log($"Pfad {_FilesTempPath} wird angelegt...")
@@ -120,7 +120,7 @@ Public Class OAuftragServiceProvider
 
         Log("Starte Login...")
         Dim res = _ClientOAuftrag.Login(New AuthUser With {
-                                            .Version = Globals.ProgrammVersion,
+                                            .Version = App.Globals.ProgrammVersion,
                                             .EvrovanKdNr = _VorgabeEvrovanKdNr,
                                             .UserName = _VorgabeWsUsername,
                                             .Password = _VorgabeWsPassword})
@@ -128,8 +128,8 @@ Public Class OAuftragServiceProvider
         ' If the service answers with ok = False, the message is logged and False blocks
         ' StartUploads.
         If res IsNot Nothing AndAlso res.ok = False Then
-            Log("Problem beim OAuftrag-Webservice Login", Error_)
-            Log(res?.message, Error_)
+            Log("Problem beim OAuftrag-Webservice Login", kritisch)
+            Log(res?.message, kritisch)
             Return False
         End If
 
@@ -145,7 +145,7 @@ Public Class OAuftragServiceProvider
     Private Function CheckCanceled() As Boolean
         If _CancelToken.IsCancellationRequested Then
             _VerarbeitungAbgebrochen = True
-            Log("Verarbeitung wurde durch den Benutzer abgebrochen.", Warnung)
+            Log("Verarbeitung wurde durch den Benutzer abgebrochen.", unkritisch)
             _CancelToken.ThrowIfCancellationRequested()
         End If
         Return _VerarbeitungAbgebrochen
@@ -158,7 +158,7 @@ Public Class OAuftragServiceProvider
     Public Sub StartUploads()
         Try
             If _InitOK = False Then
-                Log("Verarbeitung NICHT gestartet => Initialisierung war nicht erfolgreich", Error_)
+                Log("Verarbeitung NICHT gestartet => Initialisierung war nicht erfolgreich", kritisch)
                 Exit Sub
             End If
 
@@ -199,7 +199,7 @@ Public Class OAuftragServiceProvider
             If ok Then
                 Log("Uploads erfolgreich abgeschlossen.")
             Else
-                Log("Uploads fehlgeschlagen.", Error_)
+                Log("Uploads fehlgeschlagen.", kritisch)
             End If
 
             swGesamt.Stop()
@@ -326,11 +326,11 @@ Public Class OAuftragServiceProvider
             If result.ok Then
                 Return True
             Else
-                Log("Problem beim OAuftrag-Webservice Aufruf", Error_)
-                Log(result.message, Error_)
+                Log("Problem beim OAuftrag-Webservice Aufruf", kritisch)
+                Log(result.message, kritisch)
             End If
         Else
-            Log("Unbekannter Rückgabewert", Error_)
+            Log("Unbekannter Rückgabewert", kritisch)
         End If
         Return False
     End Function
@@ -346,11 +346,11 @@ Public Class OAuftragServiceProvider
             If res.ok Then
                 Log($"{res.values.Count} Konten gefunden.")
             Else
-                Log("Problem beim OAuftrag-Webservice Aufruf", Error_)
-                Log(res.message, Error_)
+                Log("Problem beim OAuftrag-Webservice Aufruf", kritisch)
+                Log(res.message, kritisch)
             End If
         Else
-            Log("Unbekannter Rückgabewert", Error_)
+            Log("Unbekannter Rückgabewert", kritisch)
         End If
         Return res
     End Function
@@ -365,33 +365,33 @@ Public Class OAuftragServiceProvider
             If res.ok Then
                 Log($"Konto '{Device.Benutzer}' erfolgreich freigegeben.")
             Else
-                Log("Problem beim OAuftrag-Webservice Aufruf", Error_)
-                Log(res.message, Error_)
+                Log("Problem beim OAuftrag-Webservice Aufruf", kritisch)
+                Log(res.message, kritisch)
             End If
         Else
-            Log("Unbekannter Rückgabewert", Error_)
+            Log("Unbekannter Rückgabewert", kritisch)
         End If
         Return res
     End Function
 
     Private Sub Log(Meldung As String)
-        Log(Meldung, Keine)
+        Log(Meldung, nicht_zugewiesen)
     End Sub
 
     Private Sub Log(Meldung As String, Level As ProgLog.Wichtigkeit)
-        ProgLog.Anlegen(ProgLog.EvrovanModul.Webservice_OAuftrag, Meldung, Level, True)
+        ProgLog.Anlegen(ProgLog.EvrovanModul.StammdatenAbgleich_Dienst, Meldung, Level, True)
         If _LogCallback IsNot Nothing Then
             _LogCallback.Invoke(Meldung, Level)
         End If
     End Sub
 
     Private Sub Log(Meldung As String, ex As Exception)
-        ProgLog.Anlegen(ProgLog.EvrovanModul.Webservice_OAuftrag, Meldung, ex, Error_, True)
+        ProgLog.Anlegen(ProgLog.EvrovanModul.StammdatenAbgleich_Dienst, Meldung, ex, kritisch, True)
         If _LogCallback IsNot Nothing Then
             ' The callback receives the exception message and stack trace instead of Meldung.
             ' The program log gets both.
             Meldung = ex.Message & vbCrLf & ex.StackTrace
-            _LogCallback.Invoke(Meldung, Error_)
+            _LogCallback.Invoke(Meldung, kritisch)
         End If
     End Sub
 

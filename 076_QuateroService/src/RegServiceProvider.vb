@@ -41,11 +41,11 @@ Public Class RegServiceProvider
     Private Function GetWebServiceURL() As String
         If IsTEST = True Then
 
-            Return LIVE_SYSTEM_URL
+            Return Quatero.Basis.Registry.RegistryStr.GetSetting(Quatero.Basis.Registry.RegistrySection.Lokal, "EvrovanRegService_Url", LIVE_SYSTEM_URL)
 
         Else
 
-            Return LIVE_SYSTEM_URL
+            Return Quatero.Basis.Registry.RegistryStr.GetSetting(Quatero.Basis.Registry.RegistrySection.Lokal, "EvrovanRegService_Url", LIVE_SYSTEM_URL)
 
         End If
 
@@ -62,6 +62,8 @@ Public Class RegServiceProvider
         End If
 
         result.Security.Mode = ServiceModel.BasicHttpSecurityMode.Transport
+        ' A plain http address (a service on this machine) carries no transport security.
+        If GetWebServiceURL().StartsWith("http:") Then result.Security.Mode = ServiceModel.BasicHttpSecurityMode.None
         result.Security.Transport.ClientCredentialType = ServiceModel.HttpClientCredentialType.None
         result.Security.Transport.ProxyCredentialType = ServiceModel.HttpProxyCredentialType.None
         result.Security.Transport.Realm = ""

@@ -64,7 +64,7 @@ Public Class ServiceProvider
         ProductionMode = True
 #End If
         If ProductionMode Then
-            Return LIVE_SYSTEM_URL
+            Return Quatero.Basis.Registry.RegistryStr.GetSetting(Quatero.Basis.Registry.RegistrySection.Lokal, "EvrovanService_Url", LIVE_SYSTEM_URL)
         Else
             Return TEST_SYSTEM_URL
         End If
@@ -76,6 +76,8 @@ Public Class ServiceProvider
         ' Credentials are sent as ordinary call parameters, so their protection rests on the HTTPS
         ' transport chosen here.
         myBinding.Security.Mode = BasicHttpSecurityMode.Transport
+        ' A plain http address (a service on this machine) carries no transport security.
+        If GetWebServiceURL().StartsWith("http:") Then myBinding.Security.Mode = BasicHttpSecurityMode.None
         ' No Transport level authentication.
         myBinding.Security.Transport.ClientCredentialType = HttpClientCredentialType.None
         'No Proxy

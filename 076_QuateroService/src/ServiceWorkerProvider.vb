@@ -17,13 +17,13 @@ Public Class ServiceWorkerProvider
     Public Shared Function RunServiceWorker(ByVal Parameter As String) As Boolean
         Try
             Dim p As ProcessStartInfo = New ProcessStartInfo()
-            p.FileName = UtilString.BackslashAnhängen(ProgPfad.AnwendungsPfad) & "DLLs\" & "Quatero.Service.Worker.exe"
+            p.FileName = UtilString.BackslashAnhängen(App.ProgPfad.AnwendungsPfad) & "DLLs\" & "Quatero.Service.Worker.exe"
 
             If Not IO.File.Exists(p.FileName) Then p.FileName = "C:\quatero.net\DLLs\Quatero.Service.Worker.exe"
 
             ' DBName is quoted so a path with spaces stays one argument. Parameter is appended
             ' last, unchanged.
-            p.Arguments = "/firma=" & RegistryStr.RegistryFirma & " /CurrentUserID=" & ZugriffRecht.GetCurrentUserID() & " /CurrentMandant=" & ZugriffRecht.GetCurrentMandant() & " /Softwarehaus=" & App.Softwarehaus & " /Modul=" & CInt(ProgrammModus.ProgrammModulModus) & " /DBName=" & Chr(34) & ProgPfad.AnwendungsPfad_MitDateiName & Chr(34) & " " & Parameter
+            p.Arguments = "/firma=" & RegistryStr.RegistryFirma & " /CurrentUserID=" & ZugriffRecht.GetCurrentUserID() & " /CurrentMandant=" & ZugriffRecht.GetCurrentMandant() & " /Softwarehaus=" & App.Softwarehaus & " /Modul=" & CInt(App.ProgrammModus.ProgrammModulModus) & " /DBName=" & Chr(34) & App.ProgPfad.AnwendungsPfad_MitDateiName & Chr(34) & " " & Parameter
             Dim proc As Process = Process.Start(p)
         Catch ex As Exception
             Return False

@@ -36,7 +36,7 @@ Partial Class SupportInfoFrage
         Me.btnJa.Location = New System.Drawing.Point(56, 80)
         Me.btnJa.Name = "btnJa"
         Me.btnJa.Size = New System.Drawing.Size(105, 32)
-        Me.btnJa.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.HöheMedium
+        Me.btnJa.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnJa.EvrovanClickOnEnter = False
         Me.btnJa.EvrovanImageKey = Nothing
         Me.btnJa.TabIndex = 0
@@ -65,7 +65,7 @@ Partial Class SupportInfoFrage
         Me.btnMorgenFragen.Location = New System.Drawing.Point(167, 80)
         Me.btnMorgenFragen.Name = "btnMorgenFragen"
         Me.btnMorgenFragen.Size = New System.Drawing.Size(105, 32)
-        Me.btnMorgenFragen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.HöheMedium
+        Me.btnMorgenFragen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnMorgenFragen.EvrovanClickOnEnter = False
         Me.btnMorgenFragen.EvrovanImageKey = Nothing
         Me.btnMorgenFragen.TabIndex = 2
@@ -80,7 +80,7 @@ Partial Class SupportInfoFrage
         Me.btnNein.Location = New System.Drawing.Point(278, 80)
         Me.btnNein.Name = "btnNein"
         Me.btnNein.Size = New System.Drawing.Size(105, 32)
-        Me.btnNein.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.HöheMedium
+        Me.btnNein.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnNein.EvrovanClickOnEnter = False
         Me.btnNein.EvrovanImageKey = Nothing
         Me.btnNein.TabIndex = 3

@@ -32,11 +32,11 @@ Public Class SupportInfoProvider
     Private Function GetWebServiceURL() As String
         If IsTEST = True Then
 
-            Return LIVE_SYSTEM_URL
+            Return Quatero.Basis.Registry.RegistryStr.GetSetting(Quatero.Basis.Registry.RegistrySection.Lokal, "EvrovanSupportInfo_Url", LIVE_SYSTEM_URL)
 
         Else
 
-            Return LIVE_SYSTEM_URL
+            Return Quatero.Basis.Registry.RegistryStr.GetSetting(Quatero.Basis.Registry.RegistrySection.Lokal, "EvrovanSupportInfo_Url", LIVE_SYSTEM_URL)
 
         End If
 
@@ -53,6 +53,8 @@ Public Class SupportInfoProvider
         End If
 
         result.Security.Mode = ServiceModel.BasicHttpSecurityMode.Transport
+        ' A plain http address (a service on this machine) carries no transport security.
+        If GetWebServiceURL().StartsWith("http:") Then result.Security.Mode = ServiceModel.BasicHttpSecurityMode.None
         result.Security.Transport.ClientCredentialType = ServiceModel.HttpClientCredentialType.None
         result.Security.Transport.ProxyCredentialType = ServiceModel.HttpProxyCredentialType.None
         result.Security.Transport.Realm = ""
@@ -160,7 +162,7 @@ Public Class SupportInfoProvider
 
             Dim ws As New EvrovanSupportInfo.SupportInfoSoapClient(binding, endpoint)
 
-            Dim extID As New EvrovanSupportInfo.Identification
+            Dim extID As New EvrovanWebserviceManager.Identification
             extID.ApplicationKey = Me.ApplicationKey
             extID.Computername = Quatero.Basis.IxmeTo.UtilSystem.GetComputerName
             Dim sendInfo As New EvrovanSupportInfo.SupportInformation
@@ -255,10 +257,10 @@ Public Class SupportInfoProvider
             ' 999 is logged as Fehler and other positive codes as Warnung. Both return False.
             ' Zero or a negative code counts as success.
             If ergebnis.ErrCode = 999 Then
-                Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.Steuerung, "SendSpInfo_" & ergebnis.ErrCode & ":" & ergebnis.ErrText, Basis.ProgLog.Wichtigkeit.Fehler)
+                Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.Allgemein, "SendSpInfo_" & ergebnis.ErrCode & ":" & ergebnis.ErrText, Basis.ProgLog.Wichtigkeit.kritisch)
                 Return False
             ElseIf ergebnis.ErrCode > 0 Then
-                Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.Steuerung, "SendSpInfo_" & ergebnis.ErrCode & ":" & ergebnis.ErrText, Basis.ProgLog.Wichtigkeit.Warnung)
+                Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.Allgemein, "SendSpInfo_" & ergebnis.ErrCode & ":" & ergebnis.ErrText, Basis.ProgLog.Wichtigkeit.unkritisch)
                 Return False
             Else
                 'OK
@@ -267,7 +269,7 @@ Public Class SupportInfoProvider
         Catch exp As Exception
             ' Exceptions, including service and connection failures, are logged as
             ' Schwerwiegend and not rethrown.
-            Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.Steuerung, "SendSpInfo_" & exp.Message, Basis.ProgLog.Wichtigkeit.Schwerwiegend)
+            Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.Allgemein, "SendSpInfo_" & exp.Message, Basis.ProgLog.Wichtigkeit.sehr_kritisch)
             Return False
         End Try
 

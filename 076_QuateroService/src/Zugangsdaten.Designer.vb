@@ -62,7 +62,7 @@ Partial Class Zugangsdaten
         Me.txtPasswort.VorgabeInfoText = Nothing
         Me.txtPasswort.VorgabeKey = "EvrovanService_Passwort"
         Me.txtPasswort.VorgabeRegistrySection = Nothing
-        Me.txtPasswort.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.VorgabeComputerbezogene
+        Me.txtPasswort.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'EvrovanLabel3
         '
@@ -84,7 +84,7 @@ Partial Class Zugangsdaten
         Me.txtBenutzername.VorgabeInfoText = Nothing
         Me.txtBenutzername.VorgabeKey = "EvrovanService_BenutzerName"
         Me.txtBenutzername.VorgabeRegistrySection = Nothing
-        Me.txtBenutzername.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.VorgabeComputerbezogene
+        Me.txtBenutzername.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'EvrovanLabel2
         '
@@ -106,7 +106,7 @@ Partial Class Zugangsdaten
         Me.txtMandant.VorgabeInfoText = Nothing
         Me.txtMandant.VorgabeKey = "EvrovanService_EvrovanMandant"
         Me.txtMandant.VorgabeRegistrySection = Nothing
-        Me.txtMandant.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.VorgabeComputerbezogene
+        Me.txtMandant.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'EvrovanLabel1
         '
@@ -132,7 +132,7 @@ Partial Class Zugangsdaten
         Me.chkServiceAktiv.VorgabeInfoText = "Bestimmt ob in der Auftragsannahme der Onlineaufträge Button sichtbar ist."
         Me.chkServiceAktiv.VorgabeKey = "EvrovanServiceAktiv"
         Me.chkServiceAktiv.VorgabeRegistrySection = Nothing
-        Me.chkServiceAktiv.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.VorgabeComputerbezogene
+        Me.chkServiceAktiv.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Zugangsdaten
         '

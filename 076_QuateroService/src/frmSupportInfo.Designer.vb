@@ -68,7 +68,7 @@ Partial Class frmSupportInfo
         Me.btnSupportInfoSenden.Location = New System.Drawing.Point(20, 91)
         Me.btnSupportInfoSenden.Name = "btnSupportInfoSenden"
         Me.btnSupportInfoSenden.Size = New System.Drawing.Size(145, 39)
-        Me.btnSupportInfoSenden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.ShortDefault
+        Me.btnSupportInfoSenden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnSupportInfoSenden.EvrovanClickOnEnter = False
         Me.btnSupportInfoSenden.EvrovanImageKey = Nothing
         Me.btnSupportInfoSenden.TabIndex = 0
@@ -112,7 +112,7 @@ Partial Class frmSupportInfo
         Me.txtLastSendDatum.EvrovanDataBoundProzentBox = False
         Me.txtLastSendDatum.EvrovanFormatEnabled = False
         Me.txtLastSendDatum.EvrovanFormatString = "#,##0.00"
-        Me.txtLastSendDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValueTypNone
+        Me.txtLastSendDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtLastSendDatum.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtLastSendDatum.EvrovanOnFocusTextSelected = False
         Me.txtLastSendDatum.EvrovanProzentAusgabeAktivieren = False
@@ -129,7 +129,7 @@ Partial Class frmSupportInfo
         Me.txtAktiviertDatum.EvrovanDataBoundProzentBox = False
         Me.txtAktiviertDatum.EvrovanFormatEnabled = False
         Me.txtAktiviertDatum.EvrovanFormatString = "#,##0.00"
-        Me.txtAktiviertDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValueTypNone
+        Me.txtAktiviertDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtAktiviertDatum.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAktiviertDatum.EvrovanOnFocusTextSelected = False
         Me.txtAktiviertDatum.EvrovanProzentAusgabeAktivieren = False

@@ -101,7 +101,7 @@ Public Class EvrovanWarteFensterViewModel
         Me.RepeatBeahavior = RepeatBehavior.Forever
         ' The logo is chosen once, at construction. A later change of App.Softwarehaus does not
         ' update an open window.
-        If App.Softwarehaus = E_Softwarehaus.Quatero Then
+        If App.Softwarehaus = Datentypen.BaseSoftwarehausOption.Evrovan Then
             Me.Logo = "pack://application:,,,/Quatero.Basis.WPF;component/Images/Allg/Quatero_logo.png"
         Else
             Me.Logo = "pack://application:,,,/Quatero.Basis.WPF;component/Images/Allg/DORDEREL_logo.png"

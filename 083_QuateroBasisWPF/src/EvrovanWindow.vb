@@ -63,7 +63,7 @@ Public Class EvrovanWindow
     Public Shared ReadOnly EvrovanWindowHelpKontextProperty As DependencyProperty =
          DependencyProperty.Register("EvrovanWindowHelpKontext",
          GetType(EvrovanHilfeKontextIDs), GetType(EvrovanWindow),
-         New PropertyMetadata(EvrovanHilfeKontextIDs.HelpId_Inhalt))
+         New PropertyMetadata(EvrovanHilfeKontextIDs.Start))
 
 
     ''' <summary>
@@ -153,7 +153,7 @@ Public Class EvrovanWindow
             Dim i As New EvrovanImageList
 
             ' The icon depends on App.Softwarehaus.
-            If App.Softwarehaus = JalleVik Then
+            If App.Softwarehaus = Datentypen.BaseSoftwarehausOption.QuaveTix Then
                 Icon = i.Allg_LiBraS48
             Else
                 Icon = i.Allg_EvrovanLogo32

@@ -79,22 +79,22 @@ Public Class ProjektRegieZeilentypToBrush
 
 		' Types without a case here get Transparent, which makes Convert return Nothing.
 		Select Case Zeilentyp
-			Case evrovanProjektauftrag.AuftragPositionsarten.UeberschriftHStufe1
+			Case evrovanProjektauftrag.AuftragPositionsarten.Z_Titel
 				Return objAnzeigeFarben(5)
-			Case evrovanProjektauftrag.AuftragPositionsarten.UeberschriftHStufe2
+			Case evrovanProjektauftrag.AuftragPositionsarten.Z_Los
 				Return objAnzeigeFarben(6)
-			Case evrovanProjektauftrag.AuftragPositionsarten.UeberschriftHStufe3
+			Case evrovanProjektauftrag.AuftragPositionsarten.Z_Abschnitt
 				Return objAnzeigeFarben(7)
-			Case evrovanProjektauftrag.AuftragPositionsarten.UeberschriftHStufe4
+			Case evrovanProjektauftrag.AuftragPositionsarten.Z_Hauptabschnitt
 				Return objAnzeigeFarben(8)
-			Case evrovanProjektauftrag.AuftragPositionsarten.Sonderleistung
+			Case evrovanProjektauftrag.AuftragPositionsarten.Z_Fremdleistung
 				Return objAnzeigeFarben(2)
-			Case evrovanProjektauftrag.AuftragPositionsarten.Stundenlohnposition
+			Case evrovanProjektauftrag.AuftragPositionsarten.Z_StundenLohn
 				Return objAnzeigeFarben(3)
-			Case evrovanProjektauftrag.AuftragPositionsarten.Zuschlagsposition
+			Case evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag
 				Return objAnzeigeFarben(4)
 			' Text lines use the same color as surcharge lines (slot 4).
-			Case evrovanProjektauftrag.AuftragPositionsarten.Textposition
+			Case evrovanProjektauftrag.AuftragPositionsarten.Z_RegieTextposition
 				Return objAnzeigeFarben(4)
 			Case Else
 				Return Colors.Transparent

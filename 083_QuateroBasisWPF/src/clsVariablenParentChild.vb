@@ -81,7 +81,7 @@ Public Class clsVariablenParentChild
                     Node.InsertChild(Nodenew, False)
 
                     If objNodesByName.ContainsKey(VariablenName) Then
-                        objNodesByName.Add(VariablenName, Nodenew)
+                        objNodesByName(VariablenName) = Nodenew
                     Else
                         objNodesByName.Add(VariablenName, Nodenew)
                     End If

@@ -3,6 +3,9 @@ Public Interface IZUGFeRDErzeugung
         Basic
         Comfort
         Extended
+        ZUGFeRD2_1
+        ''' <summary>The German public-sector e-invoice: like ZUGFeRD 2.1, with postcode and country always written.</summary>
+        XRechnung
     End Enum
     ''' <summary>
     ''' Writes the e-invoice data into DestDoc itself. SkontoTeilbeträge carries the discount

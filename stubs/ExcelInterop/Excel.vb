@@ -18,6 +18,20 @@ Namespace Global.Microsoft.Office.Interop.Excel
             End Get
         End Property
 
+        ''' <summary>The active workbook's sheet; Nothing while no workbook is open.</summary>
+        Public ReadOnly Property ActiveSheet As Object
+            Get
+                Return If(ActiveWorkbook Is Nothing, Nothing, ActiveWorkbook.ActiveSheet)
+            End Get
+        End Property
+
+        ''' <summary>The active workbook's sheet; a workbook holds one, so any index gives it.</summary>
+        Public ReadOnly Property Worksheets(ByVal Index As Object) As Worksheet
+            Get
+                Return If(ActiveWorkbook Is Nothing, Nothing, ActiveWorkbook.Worksheets(Index))
+            End Get
+        End Property
+
         Private m_Visible As Boolean
         Public Property Visible As Boolean
             Get
@@ -73,8 +87,15 @@ Namespace Global.Microsoft.Office.Interop.Excel
                 r += 1
             Next
             wb.FullName = Filename
+            wb.Sheet.Name = Path.GetFileNameWithoutExtension(Filename)
             Return wb
         End Function
+
+        ''' <summary>Closes every workbook without saving.</summary>
+        Public Sub Close()
+            List.Clear()
+            Active = Nothing
+        End Sub
     End Class
 
     Public Class Workbook
@@ -93,6 +114,12 @@ Namespace Global.Microsoft.Office.Interop.Excel
         Public Sub Close()
             Owner.List.Remove(Me)
             If Owner.Active Is Me Then Owner.Active = Owner.List.LastOrDefault()
+        End Sub
+
+        ''' <summary>Saves first to its file when SaveChanges is True and it has one.</summary>
+        Public Sub Close(ByVal SaveChanges As Object)
+            If CBool(SaveChanges) AndAlso FullName IsNot Nothing Then SaveAs(FullName)
+            Close()
         End Sub
 
         Public ReadOnly Property ActiveSheet As Object
@@ -127,6 +154,7 @@ Namespace Global.Microsoft.Office.Interop.Excel
         Friend ReadOnly Values As New Dictionary(Of Tuple(Of Integer, Integer), Object)
         Friend ReadOnly Formats As New Dictionary(Of Tuple(Of Integer, Integer), String)
         Friend ReadOnly Fonts As New Dictionary(Of Tuple(Of Integer, Integer), Font)
+        Public Property Name As String = "Tabelle1"
 
         ''' <summary>The sheet's cells: Cells(row, column) gives one.</summary>
         Public ReadOnly Property Cells As Range
@@ -181,6 +209,13 @@ Namespace Global.Microsoft.Office.Interop.Excel
             Set(value As Object)
                 m_Sheet.Values(m_Key) = value
             End Set
+        End Property
+
+        ''' <summary>The value as text, as the cell shows it.</summary>
+        Public ReadOnly Property Text As String
+            Get
+                Return Convert.ToString(Value)
+            End Get
         End Property
 
         Public Property NumberFormat As Object

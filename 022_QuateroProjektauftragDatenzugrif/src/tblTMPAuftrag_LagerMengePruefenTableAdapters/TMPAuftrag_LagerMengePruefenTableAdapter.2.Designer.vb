@@ -2,7 +2,7 @@ Namespace tblTMPAuftrag_LagerMengePruefenTableAdapters
 	Partial Public Class TMPAuftrag_LagerMengePruefenTableAdapter
 		Inherits System.ComponentModel.Component
 
-		Public Function Fill(ByVal dataTable As tblTMPAuftrag_LagerMengePruefen.TMPAuftrag_LagerMengePruefenDataTable, ByVal ProgID As String, ByVal AuftragNr As String, ByVal AuftragStatus As evrovanProjektauftrag.TypAuftragStatus, ByVal SonstKey As String) As Object
+		Public Overloads Function Fill(ByVal dataTable As tblTMPAuftrag_LagerMengePruefen.TMPAuftrag_LagerMengePruefenDataTable, ByVal ProgID As String, ByVal AuftragNr As String, ByVal AuftragStatus As evrovanProjektauftrag.TypAuftragStatus, ByVal SonstKey As String) As Object
 			Me.CommandCollection(0).CommandText = "SELECT * FROM TMPAuftrag_LagerMengePruefen" & _
 				" WHERE ProgID=@ProgID" & _
 					" AND AuftragNr=@AuftragNr" & _
@@ -11,7 +11,7 @@ Namespace tblTMPAuftrag_LagerMengePruefenTableAdapters
 			SetFilterParameters(ProgID, AuftragNr, SonstKey)
 			Return Me.Fill(dataTable)
 		End Function
-		Public Function Fill(ByVal dataTable As tblTMPAuftrag_LagerMengePruefen.TMPAuftrag_LagerMengePruefenDataTable, ByVal ProgID As String, ByVal AuftragNr As String, ByVal AuftragStatus As evrovanProjektauftrag.TypAuftragStatus, ByVal SonstKey As String, ByVal AddWhere As String) As Object
+		Public Overloads Function Fill(ByVal dataTable As tblTMPAuftrag_LagerMengePruefen.TMPAuftrag_LagerMengePruefenDataTable, ByVal ProgID As String, ByVal AuftragNr As String, ByVal AuftragStatus As evrovanProjektauftrag.TypAuftragStatus, ByVal SonstKey As String, ByVal AddWhere As String) As Object
 			Me.CommandCollection(0).CommandText = "SELECT * FROM TMPAuftrag_LagerMengePruefen" & _
 				" WHERE (ProgID=@ProgID" & _
 					" AND AuftragNr=@AuftragNr" & _

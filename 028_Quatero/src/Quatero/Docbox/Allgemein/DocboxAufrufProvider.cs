@@ -52,9 +52,9 @@ namespace Quatero.Docbox.Allgemein
                 object arg6 = BelegNr;
                 object arg7 = AdrNummer;
                 object arg8 = PersonalNummer;
-                App.AccessApplication.Run("DocboxShowSuche", ref arg1, ref arg2, ref arg3, ref arg4, ref arg5, ref arg6, ref arg7, ref arg8, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value);
-                // Run passes the arguments by reference, so the values come back possibly changed,
-                // but they are only written to locals and parameters and never reach the caller.
+                App.AccessApplication.Run("DocboxShowSuche", arg1, arg2, arg3, arg4, arg5, arg6, arg7, arg8, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value, Missing.Value);
+                // The arguments go by value (Run takes them as a ParamArray); what follows only
+                // writes locals and parameters, which never reach the caller.
                 PersonalNummer = Conversions.ToInteger(arg8);
                 AdrNummer = Conversions.ToInteger(arg7);
                 BelegNr = Conversions.ToString(arg6);

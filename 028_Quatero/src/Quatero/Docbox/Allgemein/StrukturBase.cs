@@ -35,7 +35,13 @@ namespace Quatero.Docbox.Allgemein
             Mahnungen = 6,
             Materialbedarfslisten = 7,
             Rechnungen = 8,
-            Bankeinzugslisten = 9
+            Bankeinzugslisten = 9,
+            Ausgangsrechnungen = 10,
+            Unbekannt = 11,
+            Baustellenaufträge = 12,
+            Serviceaufträge = 13,
+            Zahlungsbelege = 14,
+            Sonstiges = 15
         }
 
         public enum DebitorDokumentenTyp
@@ -49,7 +55,13 @@ namespace Quatero.Docbox.Allgemein
             Mahnung = 6,
             Materialbedarfsliste = 7,
             Rechnung = 8,
-            Bankeinzugsliste = 9
+            Bankeinzugsliste = 9,
+            Ausgangsrechnung = 10,
+            unbekannt = 11,
+            Baustellenauftrag = 12,
+            Serviceauftrag = 13,
+            Zahlungsbeleg = 14,
+            Sonstiges = 15
         }
 
         //Enums Kreditor
@@ -64,7 +76,10 @@ namespace Quatero.Docbox.Allgemein
             Lieferscheine,
             Mahnungen,
             Rechnungen,
-            Überweisungslisten
+            Überweisungslisten,
+            Eingangsrechnungen,
+            WeitereBestellformulare,
+            Sonstiges
         }
 
         public enum KreditorDokumentenTyp
@@ -74,7 +89,10 @@ namespace Quatero.Docbox.Allgemein
             Lieferschein = 2,
             Mahnung = 3,
             Rechnung = 4,
-            Überweisungsliste = 5
+            Überweisungsliste = 5,
+            Eingangsrechnung = 6,
+            weitere_Bestellformulare = 7,
+            Sonstiges = 8
         }
 
         //Enums Schriftverkehr
@@ -86,24 +104,53 @@ namespace Quatero.Docbox.Allgemein
             /// </summary>
             Briefe,
             EMails,
-            Sonstiges
+            Sonstiges,
+            Briefverkehr,
+            Zertifikate,
+            SchriftverkehrAllgemein
         }
 
         public enum SchriftverkehrDokumentenTyp
         {
             Brief = 0,
             EMail = 1,
-            Sonstiges = 2
+            Sonstiges = 2,
+            Briefverkehr = 3,
+            Zertifikat = 4,
+            SchriftverkehrAllgemein = 5
         }
 
         //Enums Zeiterfassung
         public enum ZeiterfassungRegister
         {
-            Monatsabschlüsse
+            Monatsabschlüsse,
+            Arbeitszeitkorrekturen
         }
         public enum ZeiterfassungDokumentenTyp
         {
-            Monatsabschluss = 0
+            Monatsabschluss = 0,
+            Arbeitszeitkorrekturen = 1
+        }
+
+        // Each document type's register (folder): the two enums run in step, so a cast converts.
+        public static DebitorenRegister GetDebitorRegister(DebitorDokumentenTyp Typ)
+        {
+            return (DebitorenRegister)Typ;
+        }
+
+        public static KreditorenRegister GetKreditorRegister(KreditorDokumentenTyp Typ)
+        {
+            return (KreditorenRegister)Typ;
+        }
+
+        public static SchriftverkehrRegister GetSchriftverkehrRegister(SchriftverkehrDokumentenTyp Typ)
+        {
+            return (SchriftverkehrRegister)Typ;
+        }
+
+        public static ZeiterfassungRegister GetZeiterfassungRegister(ZeiterfassungDokumentenTyp Typ)
+        {
+            return (ZeiterfassungRegister)Typ;
         }
 
 
