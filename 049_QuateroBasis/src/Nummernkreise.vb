@@ -25,6 +25,22 @@ Public Class Nummernkreise
         Rechnung
         WartungsAuftrag
         WartungsRechnung
+        ' Kinds named after their tables (the test client draws numbers for them).
+        Table_KassenVerw_Kassenbuch
+        Table_KassenVerw_Kassenbuch_Splits
+        Table_KassenVerw_Kassenschnitt
+        Table_DebiVerw_Rechnungen
+        Table_DebiVerw_Mahnlauf
+        Table_DebiVerw_Abbuchung
+        Table_KrediVerw_Rechnungen
+        Table_KrediVerw_Buchungen
+        Table_KrediVerw_Mahnlauf
+        Table_KrediVerw_Abbuchung
+        Table_BankVerw_Buchungen
+        Table_BankVerw_Buchungen_Splits
+        Table_BankVerw_Abbuchungen
+        Table_base_Massnahmen
+        Table_base_MassnahmenVorlagen
     End Enum
 
     Public Shared Property SqlConnector As New SqlConnector     ' enthält den Connector zur DB (Kopie aus der Projekt-Klasse)

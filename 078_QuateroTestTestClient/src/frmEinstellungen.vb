@@ -30,7 +30,7 @@ Public Class frmEinstellungen
         RegistryStr.RegistryFirma = txtFirma.Text
 
         txtConnectionString.Text = RegistryStr.GetSetting(RegistrySection.TestClient, "ODBC_Connect")
-        SqlConnect.ConnectionString = SqlHilf.GetSQLADOString(txtConnectionString.Text, False)
+        SqlConnect.ConnectionString = Datenbank.SqlHilf.GetSQLADOString(txtConnectionString.Text, False)
 
         '#########################################################################
         Dim p As New Basis.ProgInit(Environment.GetCommandLineArgs())
@@ -71,7 +71,7 @@ Public Class frmEinstellungen
 
         RegistryStr.RegistryFirma = txtFirma.Text
 
-        SqlConnect.ConnectionString = SqlHilf.GetSQLADOString(txtConnectionString.Text, False)
+        SqlConnect.ConnectionString = Datenbank.SqlHilf.GetSQLADOString(txtConnectionString.Text, False)
 
         ' If the query failed or no row matches, SelectedValue is Nothing and CInt turns it into
         ' 0.

@@ -20,7 +20,7 @@ Public Class frmEinstellungen_dordeRel
         ' to the registry.
         chkEntwicklungsPC.Checked = Quatero.Basis.App.IsDebug
 
-        Quatero.Basis.App.Softwarehaus = AppSoftwarehaus.Evrovan
+        Quatero.Basis.App.Softwarehaus = Datentypen.BaseSoftwarehausOption.Evrovan
         Init()
     End Sub
 
@@ -34,7 +34,7 @@ Public Class frmEinstellungen_dordeRel
         ' different connection string and paths.
         RegistryStr.RegistryFirma = txtFirma.Text
         txtConnectionString.Text = RegistryStr.GetSetting(RegistrySection.TestClient, "ODBC_Connect")
-        SqlConnect.ConnectionString = SqlHilf.GetSQLADOString(txtConnectionString.Text, False)
+        SqlConnect.ConnectionString = Datenbank.SqlHilf.GetSQLADOString(txtConnectionString.Text, False)
 
         txtUtilPfad.Text = RegistryStr.GetSetting(RegistrySection.ExeFiles, "TestClientUtilPfad", "C:\")
         txtAccess.Text = RegistryStr.GetSetting(RegistrySection.ExeFiles, "TestClientAccessPfad", "C:\Programme\Microsoft Office\Office10\MSACCESS.EXE")
@@ -45,7 +45,7 @@ Public Class frmEinstellungen_dordeRel
     End Sub
 
     Public Sub SetInit()
-        SqlConnect.ConnectionString = SqlHilf.GetSQLADOString(txtConnectionString.Text, False)
+        SqlConnect.ConnectionString = Datenbank.SqlHilf.GetSQLADOString(txtConnectionString.Text, False)
     End Sub
 
 

@@ -130,7 +130,7 @@ Partial Class Form1
     Me.btnVorgabewerte.Location = New System.Drawing.Point(668, 714)
     Me.btnVorgabewerte.Name = "btnVorgabewerte"
     Me.btnVorgabewerte.Size = New System.Drawing.Size(136, 54)
-    Me.btnVorgabewerte.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button_100x40
+    Me.btnVorgabewerte.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
     Me.btnVorgabewerte.EvrovanClickOnEnter = False
     Me.btnVorgabewerte.EvrovanImageKey = Nothing
     Me.btnVorgabewerte.TabIndex = 5
@@ -182,7 +182,7 @@ Partial Class Form1
     Me.EvrovanTextBox5.EvrovanDataBoundProzentBox = False
     Me.EvrovanTextBox5.EvrovanFormatEnabled = False
     Me.EvrovanTextBox5.EvrovanFormatString = "#,##0.00"
-    Me.EvrovanTextBox5.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal1
+    Me.EvrovanTextBox5.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
     Me.EvrovanTextBox5.EvrovanOnFocusCursorOnTextEnd = False
     Me.EvrovanTextBox5.EvrovanOnFocusTextSelected = False
     Me.EvrovanTextBox5.EvrovanProzentAusgabeAktivieren = False
@@ -290,7 +290,7 @@ Partial Class Form1
     Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
     Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
     Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = Nothing
-    Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.[Nothing]
+    Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
     Me.EvrovanSplitContainer1.TabIndex = 26
     '
     'Button7
@@ -441,7 +441,7 @@ Partial Class Form1
     Me.btnVorgabwerteWordvorlagen.Location = New System.Drawing.Point(624, 598)
     Me.btnVorgabwerteWordvorlagen.Name = "btnVorgabwerteWordvorlagen"
     Me.btnVorgabwerteWordvorlagen.Size = New System.Drawing.Size(87, 54)
-    Me.btnVorgabwerteWordvorlagen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button_100x40
+    Me.btnVorgabwerteWordvorlagen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
     Me.btnVorgabwerteWordvorlagen.EvrovanClickOnEnter = False
     Me.btnVorgabwerteWordvorlagen.EvrovanImageKey = Nothing
     Me.btnVorgabwerteWordvorlagen.TabIndex = 42
@@ -455,7 +455,7 @@ Partial Class Form1
     Me.btnVorgabwerteVorgaben.Location = New System.Drawing.Point(717, 598)
     Me.btnVorgabwerteVorgaben.Name = "btnVorgabwerteVorgaben"
     Me.btnVorgabwerteVorgaben.Size = New System.Drawing.Size(87, 54)
-    Me.btnVorgabwerteVorgaben.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button_100x40
+    Me.btnVorgabwerteVorgaben.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
     Me.btnVorgabwerteVorgaben.EvrovanClickOnEnter = False
     Me.btnVorgabwerteVorgaben.EvrovanImageKey = Nothing
     Me.btnVorgabwerteVorgaben.TabIndex = 43
@@ -536,7 +536,7 @@ Partial Class Form1
     Me.EvrovanFormBackupTop = -5
     Me.EvrovanFormMouseDownEnabled = True
     Me.EvrovanFormTabWithEnterEnabled = True
-    Me.EvrovanFormWindowSaveOption = Quatero.Basis.Forms.UtilFormWindowSaveOption.[Nothing]
+    Me.EvrovanFormWindowSaveOption = Quatero.Basis.Forms.UtilFormWindowSaveOption.SaveNone
     Me.Text = "Form1"
     Me.EvrovanSplitContainer1.Panel1.ResumeLayout(False)
     Me.EvrovanSplitContainer1.Panel1.PerformLayout()

@@ -91,17 +91,17 @@ Public Class Form1
 
   Private Sub btnVorgabewerte_Click(sender As Object, e As EventArgs) Handles btnVorgabewerte.Click
     CType(Me.SubFormHolder1.SubForm, frmEinstellungen).SetInit()
-    VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Keine, False, False, Nothing, VorgabeBaumConfigFile.Standard)
+    VorgabeApp.OpenVorgabewerte(VorgabeParentNode.None, False, False, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
   End Sub
 
   Private Sub btnVorgabwerteWordvorlagen_Click(sender As Object, e As EventArgs) Handles btnVorgabwerteWordvorlagen.Click
     CType(Me.SubFormHolder1.SubForm, frmEinstellungen).SetInit()
-    VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Allgemein, "Serienbriefe", False, Nothing, VorgabeBaumConfigFile.Standard)
+    VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Allgemein, "Serienbriefe", False, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
   End Sub
 
   Private Sub btnVorgabwerteVorgaben_Click(sender As Object, e As EventArgs) Handles btnVorgabwerteVorgaben.Click
     CType(Me.SubFormHolder1.SubForm, frmEinstellungen).SetInit()
-    VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Allgemein, "Vorgaben", False, Nothing, VorgabeBaumConfigFile.Standard)
+    VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Allgemein, "Vorgaben", False, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
   End Sub
 
   Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
@@ -458,13 +458,13 @@ Public Class Form1
     If exelCon.CheckExcel Then
       ' The field names must match the column aliases in the SELECT; SuchName is a constant empty
       ' column.
-      f = New ExcelConFeldFormat("Nummer", "#0", UtilDatentyp.Int_32)
+      f = New ExcelConFeldFormat("Nummer", "#0", UtilDatentyp.TypInteger)
       FeldFormatColl.Add(f)
-      f = New ExcelConFeldFormat("SuchName", "", UtilDatentyp.String_)
+      f = New ExcelConFeldFormat("SuchName", "", UtilDatentyp.TypString)
       FeldFormatColl.Add(f)
-      f = New ExcelConFeldFormat("AnlageDatum", "dd.MM.yyyy", UtilDatentyp.DateTime)
+      f = New ExcelConFeldFormat("AnlageDatum", "dd.MM.yyyy", UtilDatentyp.TypDate)
       FeldFormatColl.Add(f)
-      f = New ExcelConFeldFormat("Betrag", "#,##0.00", UtilDatentyp.DecimalNumber)
+      f = New ExcelConFeldFormat("Betrag", "#,##0.00", UtilDatentyp.TypDecimal)
       FeldFormatColl.Add(f)
 
       ' Formats are assigned before the workbook is created and the data exported.

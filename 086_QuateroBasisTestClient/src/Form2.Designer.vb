@@ -197,7 +197,7 @@ Partial Class Form2
         Me.ZuschlagVkKleinteile.Size = New System.Drawing.Size(83, 20)
         Me.ZuschlagVkKleinteile.EvrovanFormatEnabled = True
         Me.ZuschlagVkKleinteile.EvrovanFormatString = "#,##0.00"
-        Me.ZuschlagVkKleinteile.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.ZuschlagVkKleinteile.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.ZuschlagVkKleinteile.TabIndex = 16
         '
         'ZuschlagVK
@@ -209,7 +209,7 @@ Partial Class Form2
         Me.ZuschlagVK.Size = New System.Drawing.Size(83, 20)
         Me.ZuschlagVK.EvrovanFormatEnabled = True
         Me.ZuschlagVK.EvrovanFormatString = "#,##0.00"
-        Me.ZuschlagVK.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.ZuschlagVK.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.ZuschlagVK.TabIndex = 15
         '
         'RegieZuschlagsMultiFest
@@ -221,7 +221,7 @@ Partial Class Form2
         Me.RegieZuschlagsMultiFest.Size = New System.Drawing.Size(83, 20)
         Me.RegieZuschlagsMultiFest.EvrovanFormatEnabled = False
         Me.RegieZuschlagsMultiFest.EvrovanFormatString = "#,##0.00"
-        Me.RegieZuschlagsMultiFest.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.RegieZuschlagsMultiFest.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.RegieZuschlagsMultiFest.TabIndex = 14
         '
         'AuftragZuschlagsMultiFest
@@ -233,7 +233,7 @@ Partial Class Form2
         Me.AuftragZuschlagsMultiFest.Size = New System.Drawing.Size(83, 20)
         Me.AuftragZuschlagsMultiFest.EvrovanFormatEnabled = False
         Me.AuftragZuschlagsMultiFest.EvrovanFormatString = "#,##0.00"
-        Me.AuftragZuschlagsMultiFest.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.AuftragZuschlagsMultiFest.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.AuftragZuschlagsMultiFest.TabIndex = 13
         '
         'bezZuschlagGruppenBezeichnung
@@ -350,7 +350,7 @@ Partial Class Form2
         Me.Brutto.Size = New System.Drawing.Size(84, 20)
         Me.Brutto.EvrovanFormatEnabled = True
         Me.Brutto.EvrovanFormatString = "#,##0.00"
-        Me.Brutto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.Brutto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Brutto.TabIndex = 8
         '
         'lblWerks
@@ -371,7 +371,7 @@ Partial Class Form2
         Me.Netto.Size = New System.Drawing.Size(81, 20)
         Me.Netto.EvrovanFormatEnabled = True
         Me.Netto.EvrovanFormatString = "#,##0.00"
-        Me.Netto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.Netto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Netto.TabIndex = 30
         '
         'lblNetto
@@ -402,7 +402,7 @@ Partial Class Form2
         Me.Werks.Size = New System.Drawing.Size(84, 20)
         Me.Werks.EvrovanFormatEnabled = True
         Me.Werks.EvrovanFormatString = "#,##0.00"
-        Me.Werks.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.Werks.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Werks.TabIndex = 32
         '
         'Label17
@@ -504,7 +504,7 @@ Partial Class Form2
         Me.EKMulti.Size = New System.Drawing.Size(83, 20)
         Me.EKMulti.EvrovanFormatEnabled = False
         Me.EKMulti.EvrovanFormatString = "#,##0.00"
-        Me.EKMulti.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.EKMulti.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.EKMulti.TabIndex = 11
         '
         'EK
@@ -516,7 +516,7 @@ Partial Class Form2
         Me.EK.Size = New System.Drawing.Size(83, 20)
         Me.EK.EvrovanFormatEnabled = True
         Me.EK.EvrovanFormatString = "#,##0.00"
-        Me.EK.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.EK.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.EK.TabIndex = 12
         '
         'ListenVk
@@ -528,7 +528,7 @@ Partial Class Form2
         Me.ListenVk.Size = New System.Drawing.Size(83, 20)
         Me.ListenVk.EvrovanFormatEnabled = True
         Me.ListenVk.EvrovanFormatString = "#,##0.00"
-        Me.ListenVk.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.ListenVk.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.ListenVk.TabIndex = 9
         '
         'lblRabattGruppe
@@ -612,7 +612,7 @@ Partial Class Form2
         Me.VkMulti.Size = New System.Drawing.Size(83, 20)
         Me.VkMulti.EvrovanFormatEnabled = False
         Me.VkMulti.EvrovanFormatString = "#,##0.00"
-        Me.VkMulti.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.VkMulti.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.VkMulti.TabIndex = 28
         Me.VkMulti.Visible = False
         '
@@ -625,7 +625,7 @@ Partial Class Form2
         Me.Nummer.Size = New System.Drawing.Size(15, 20)
         Me.Nummer.EvrovanFormatEnabled = False
         Me.Nummer.EvrovanFormatString = "#,##0.00"
-        Me.Nummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.Nummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Nummer.TabIndex = 19
         Me.Nummer.Visible = False
         '
@@ -639,7 +639,7 @@ Partial Class Form2
         Me.PreisArt.Size = New System.Drawing.Size(83, 20)
         Me.PreisArt.EvrovanFormatEnabled = False
         Me.PreisArt.EvrovanFormatString = "#,##0.00"
-        Me.PreisArt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.PreisArt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.PreisArt.TabIndex = 30
         Me.PreisArt.Visible = False
         '
@@ -653,7 +653,7 @@ Partial Class Form2
         Me.VKMultiKleinteile.Size = New System.Drawing.Size(83, 20)
         Me.VKMultiKleinteile.EvrovanFormatEnabled = False
         Me.VKMultiKleinteile.EvrovanFormatString = "#,##0.00"
-        Me.VKMultiKleinteile.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.VKMultiKleinteile.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.VKMultiKleinteile.TabIndex = 29
         Me.VKMultiKleinteile.Visible = False
         '
@@ -667,7 +667,7 @@ Partial Class Form2
         Me.Rab_ZuschlagGruppeKleinteile.Size = New System.Drawing.Size(83, 20)
         Me.Rab_ZuschlagGruppeKleinteile.EvrovanFormatEnabled = False
         Me.Rab_ZuschlagGruppeKleinteile.EvrovanFormatString = "#,##0.00"
-        Me.Rab_ZuschlagGruppeKleinteile.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.Rab_ZuschlagGruppeKleinteile.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Rab_ZuschlagGruppeKleinteile.TabIndex = 31
         Me.Rab_ZuschlagGruppeKleinteile.Visible = False
         '
@@ -681,7 +681,7 @@ Partial Class Form2
         Me.Rab_ZuschlagGruppeAuftrag.Size = New System.Drawing.Size(83, 20)
         Me.Rab_ZuschlagGruppeAuftrag.EvrovanFormatEnabled = False
         Me.Rab_ZuschlagGruppeAuftrag.EvrovanFormatString = "#,##0.00"
-        Me.Rab_ZuschlagGruppeAuftrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.Rab_ZuschlagGruppeAuftrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Rab_ZuschlagGruppeAuftrag.TabIndex = 32
         Me.Rab_ZuschlagGruppeAuftrag.Visible = False
         '
@@ -737,7 +737,7 @@ Partial Class Form2
         Me.Text3.Size = New System.Drawing.Size(239, 20)
         Me.Text3.EvrovanFormatEnabled = False
         Me.Text3.EvrovanFormatString = "#,##0.00"
-        Me.Text3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.Text3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Text3.TabIndex = 7
         '
         'Text2
@@ -749,7 +749,7 @@ Partial Class Form2
         Me.Text2.Size = New System.Drawing.Size(239, 20)
         Me.Text2.EvrovanFormatEnabled = False
         Me.Text2.EvrovanFormatString = "#,##0.00"
-        Me.Text2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.Text2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Text2.TabIndex = 6
         '
         'Text1
@@ -761,7 +761,7 @@ Partial Class Form2
         Me.Text1.Size = New System.Drawing.Size(239, 20)
         Me.Text1.EvrovanFormatEnabled = False
         Me.Text1.EvrovanFormatString = "#,##0.00"
-        Me.Text1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.Text1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Text1.TabIndex = 5
         '
         'MatchCode
@@ -773,7 +773,7 @@ Partial Class Form2
         Me.MatchCode.Size = New System.Drawing.Size(146, 20)
         Me.MatchCode.EvrovanFormatEnabled = False
         Me.MatchCode.EvrovanFormatString = "#,##0.00"
-        Me.MatchCode.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.MatchCode.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.MatchCode.TabIndex = 4
         '
         'Artikelnummer
@@ -785,7 +785,7 @@ Partial Class Form2
         Me.Artikelnummer.Size = New System.Drawing.Size(146, 20)
         Me.Artikelnummer.EvrovanFormatEnabled = False
         Me.Artikelnummer.EvrovanFormatString = "#,##0.00"
-        Me.Artikelnummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.Artikelnummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Artikelnummer.TabIndex = 3
         '
         'Label1
@@ -808,7 +808,7 @@ Partial Class Form2
         Me.BestellNr.Size = New System.Drawing.Size(146, 20)
         Me.BestellNr.EvrovanFormatEnabled = False
         Me.BestellNr.EvrovanFormatString = "#,##0.00"
-        Me.BestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.BestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.BestellNr.TabIndex = 2
         '
         'Label2
