@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # Builds every part listed in Quatero.slnx, then runs each test assembly (bin/*.Tests) under Mono,
-# forms under Xvfb. Ends with one line "N passed, N failed"; exits non-zero on a build or test failure.
+# forms under Xvfb; an assembly that runs past 15 minutes counts as failed. Ends with one line "N passed, N failed"; exits non-zero on a build or test failure.
 set -u
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
@@ -10,7 +10,7 @@ runner="$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
 passed=0; failed=0; rc=0
 for dll in bin/*.Tests/*.Tests.dll; do
   [ -e "$dll" ] || continue
-  out=$(xvfb-run -a mono "$runner" "$dll" -noshadow -parallel none 2>&1); code=$?
+  out=$(timeout 900 xvfb-run -a mono "$runner" "$dll" -noshadow -parallel none 2>&1); code=$?
   echo "$out" | grep -vE '^\s*$' | tail -n 30
   line=$(echo "$out" | grep -oE 'Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+' | tail -n 1)
   if [ -z "$line" ]; then failed=$((failed + 1)); rc=1; echo "no result from $dll"; continue; fi

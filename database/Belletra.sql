@@ -732,3 +732,447 @@ CREATE TABLE [dbo].[Artikel_BestandBuchungen] (
     CONSTRAINT [PK_Artikel_BestandBuchungen] PRIMARY KEY ([ArtikelIdent], [ID])
 );
 GO
+-- Settings of the program (Vorgabe, 068): one row per setting, Wert as text.
+IF OBJECT_ID(N'Vorgaben') IS NULL
+CREATE TABLE [dbo].[Vorgaben] (
+    [Feldname] NVARCHAR(255) NOT NULL,
+    [Wert] NTEXT NULL,
+    CONSTRAINT [PK_Vorgaben] PRIMARY KEY ([Feldname])
+);
+GO
+-- Till receipts and their lines, invoice heads and lines, cancelled heads, and the log of sales
+-- periods sent (sales exports of 056, SalesCollector). VerkaufsdatenGesendetAn holds one bit per
+-- export target.
+IF OBJECT_ID(N'KassenBelege') IS NULL
+CREATE TABLE [dbo].[KassenBelege] (
+    [KassenNr] INT NOT NULL,
+    [BelegNr] INT NOT NULL,
+    [Datum] DATETIME NULL,
+    [AdrGruppe] TINYINT NULL,
+    [AdrNummer] INT NULL,
+    [VerkaufsdatenGesendetAn] INT NOT NULL DEFAULT (0),
+    CONSTRAINT [PK_KassenBelege] PRIMARY KEY ([KassenNr], [BelegNr])
+);
+GO
+IF OBJECT_ID(N'KassenVorgänge') IS NULL
+CREATE TABLE [dbo].[KassenVorgänge] (
+    [KassenNr] INT NOT NULL,
+    [BelegNr] INT NOT NULL,
+    [LfdNummer] INT NOT NULL,
+    [VorgangsArt] INT NULL,
+    [ArtikelIdent] INT NULL,
+    [ISBN] VARCHAR(20) NULL,
+    [MatchCode] VARCHAR(50) NULL,
+    [Menge] FLOAT NULL,
+    [VK] FLOAT NULL,
+    [BundleArtikel] VARCHAR(50) NULL,
+    CONSTRAINT [PK_KassenVorgänge] PRIMARY KEY ([KassenNr], [BelegNr], [LfdNummer])
+);
+GO
+IF OBJECT_ID(N'KleinteilKopf') IS NULL
+CREATE TABLE [dbo].[KleinteilKopf] (
+    [Nummer] INT NOT NULL,
+    [Art] INT NULL,
+    [Gruppe] TINYINT NULL,
+    [KundenNummer] INT NULL,
+    [Inaktiv] BIT NOT NULL DEFAULT (0),
+    [Erfassungsdatum] DATETIME NULL,
+    [RechungsDatum] DATETIME NULL,
+    [VerkaufsdatenGesendetAn] INT NOT NULL DEFAULT (0),
+    CONSTRAINT [PK_KleinteilKopf] PRIMARY KEY ([Nummer])
+);
+GO
+IF OBJECT_ID(N'Kleinteilelemente') IS NULL
+CREATE TABLE [dbo].[Kleinteilelemente] (
+    [KopfNummer] INT NOT NULL,
+    [LaufendeNummer] INT NOT NULL,
+    [Artikelnummer] INT NULL,
+    [ISBN] VARCHAR(20) NULL,
+    [Bezeichnung] NVARCHAR(MAX) NULL,
+    [MatchCode] VARCHAR(50) NULL,
+    [Stueck] FLOAT NULL,
+    [VK1] FLOAT NULL,
+    [BundleArtikel] VARCHAR(50) NULL,
+    CONSTRAINT [PK_Kleinteilelemente] PRIMARY KEY ([KopfNummer], [LaufendeNummer])
+);
+GO
+IF OBJECT_ID(N'KleinteilKopf_Storno') IS NULL
+CREATE TABLE [dbo].[KleinteilKopf_Storno] (
+    [Nummer] INT NOT NULL,
+    CONSTRAINT [PK_KleinteilKopf_Storno] PRIMARY KEY ([Nummer])
+);
+GO
+IF OBJECT_ID(N'VerkaufsdatenSendeHistorie') IS NULL
+CREATE TABLE [dbo].[VerkaufsdatenSendeHistorie] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [VonDatum] DATETIME NULL,
+    [BisDatum] DATETIME NULL,
+    [GesendetAn] INT NOT NULL,
+    CONSTRAINT [PK_VerkaufsdatenSendeHistorie] PRIMARY KEY ([ID])
+);
+GO
+
+-- Adressen_Alpha_Daten (Alphabuch data of an address; Belletra.Basis.tblAdressen_Alpha_Daten in 056, read by
+-- BelleTra.Adressen.Allgemein.AdrConnect before an address is deleted)
+IF OBJECT_ID(N'Adressen_Alpha_Daten') IS NULL
+CREATE TABLE [dbo].[Adressen_Alpha_Daten] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [Gruppe] TINYINT NOT NULL,
+    [Nummer] INT NOT NULL,
+    CONSTRAINT [PK_Adressen_Alpha_Daten] PRIMARY KEY ([ID])
+);
+GO
+-- Electronic delivery notes (ELS) and the ELS finder of 037_BelleTraArtikelELS: note heads, the
+-- rating of each position against the supplier orders (Artikel_ELS_Status), the finder's work
+-- tables per installation (ProgID), the export formats a download can be started for, further
+-- sender numbers of a supplier, and the views and procedures the finder reads.
+IF OBJECT_ID(N'Artikel_ELS_Kopf') IS NULL
+CREATE TABLE [dbo].[Artikel_ELS_Kopf] (
+    [ELSID] INT NOT NULL,
+    [AbholDatum] DATETIME NULL,
+    [LieferscheinNr] VARCHAR(50) NULL,
+    [Dateiname] VARCHAR(MAX) NULL,
+    [verarbeitet] BIT NOT NULL DEFAULT 0,
+    CONSTRAINT [PK_Artikel_ELS_Kopf] PRIMARY KEY ([ELSID])
+);
+GO
+IF OBJECT_ID(N'Artikel_ELS_Status') IS NULL
+CREATE TABLE [dbo].[Artikel_ELS_Status] (
+    [ELSID] INT NOT NULL,
+    [LfdNummer] INT NOT NULL,
+    [Status] VARCHAR(20) NULL,
+    [StatusNr] INT NULL,
+    [AnzBestellungen] INT NULL,
+    CONSTRAINT [PK_Artikel_ELS_Status] PRIMARY KEY ([ELSID], [LfdNummer])
+);
+GO
+IF OBJECT_ID(N'ELS_Finder_Lieferanten') IS NULL
+CREATE TABLE [dbo].[ELS_Finder_Lieferanten] (
+    [ProgID] VARCHAR(50) NOT NULL,
+    [VerkehrsNr] VARCHAR(50) NULL,
+    [Lieferant] VARCHAR(40) NULL,
+    [Verarbeiten] BIT NOT NULL DEFAULT 0,
+    [Positionen] INT NULL
+);
+GO
+IF OBJECT_ID(N'ELS_Finder_Lieferscheine') IS NULL
+CREATE TABLE [dbo].[ELS_Finder_Lieferscheine] (
+    [ProgID] VARCHAR(50) NOT NULL,
+    [ELSID] INT NOT NULL,
+    [Verarbeiten] BIT NOT NULL DEFAULT 0,
+    [AbholDatum] DATETIME NULL,
+    [LieferscheinNr] VARCHAR(50) NULL,
+    [Lieferant] VARCHAR(40) NULL,
+    [VerkehrsNr] VARCHAR(50) NULL,
+    [Dateiname] VARCHAR(MAX) NULL,
+    [StatusNr] INT NULL
+);
+GO
+IF OBJECT_ID(N'VorgabewerteBestellExport') IS NULL
+CREATE TABLE [dbo].[VorgabewerteBestellExport] (
+    [ZielFormat] VARCHAR(50) NOT NULL,
+    [FormatAktiv] BIT NOT NULL DEFAULT 0,
+    CONSTRAINT [PK_VorgabewerteBestellExport] PRIMARY KEY ([ZielFormat])
+);
+GO
+IF OBJECT_ID(N'Adressen_LieferantVerkehrsnummer') IS NULL
+CREATE TABLE [dbo].[Adressen_LieferantVerkehrsnummer] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [LieferantID] INT NOT NULL,
+    [VerkehrsNr] VARCHAR(50) NOT NULL,
+    CONSTRAINT [PK_Adressen_LieferantVerkehrsnummer] PRIMARY KEY ([ID])
+);
+GO
+-- Supplier order positions with their order head.
+CREATE VIEW SArtikelLieferantBestMitPos AS
+SELECT b.VorgangNr, d.LfdNr, d.Artikelident AS ArtikelIdent, d.Menge, b.Status, b.LieferantNr, b.AnfrageNr, b.BestellDatum
+FROM Artikel_LieferantBestellungen b INNER JOIN Artikel_LieferantBestellungen_Details d ON d.VorgangNr = b.VorgangNr
+GO
+-- A sender number's supplier: its own number or one of its further numbers.
+CREATE VIEW SArtikel_LieferantVerkehrsNr AS
+SELECT AdressID, SuchName, VerkehrsNr FROM Adressen WHERE Gruppe = 3 AND VerkehrsNr <> ''
+UNION
+SELECT a.AdressID, a.SuchName, v.VerkehrsNr FROM Adressen a INNER JOIN Adressen_LieferantVerkehrsnummer v ON v.LieferantID = a.AdressID
+GO
+-- The senders (supplier search name, sender number) of positions not yet processed.
+CREATE VIEW SArtikel_LieferantAusELS AS
+SELECT DISTINCT l.SuchName AS AdrSName, d.VerkehrsNr_Absender AS AdrVNr
+FROM Artikel_ELS_Detail d LEFT JOIN SArtikel_LieferantVerkehrsNr l ON l.VerkehrsNr = d.VerkehrsNr_Absender
+WHERE d.verarbeitet = 0
+GO
+-- Fills the finder's suppliers of this installation: one row per sender with positions not yet
+-- processed on notes fetched in the period ('*': every sender).
+CREATE PROCEDURE ELS_Finder_LieferantenErzeugen @ProgId VARCHAR(50), @VonDatum DATETIME, @BisDatum DATETIME, @Filter_VerkehrsNr VARCHAR(50)
+AS
+BEGIN
+    DELETE FROM ELS_Finder_Lieferanten WHERE ProgID = @ProgId
+    INSERT INTO ELS_Finder_Lieferanten (ProgID, VerkehrsNr, Lieferant, Verarbeiten, Positionen)
+    SELECT @ProgId, d.VerkehrsNr_Absender, MAX(l.SuchName), MIN(CAST(d.verarbeiten AS INT)), COUNT(*)
+    FROM Artikel_ELS_Detail d INNER JOIN Artikel_ELS_Kopf k ON k.ELSID = d.ELSID
+    LEFT JOIN SArtikel_LieferantVerkehrsNr l ON l.VerkehrsNr = d.VerkehrsNr_Absender
+    WHERE d.verarbeitet = 0 AND k.AbholDatum >= @VonDatum AND k.AbholDatum <= @BisDatum
+      AND (@Filter_VerkehrsNr = '*' OR d.VerkehrsNr_Absender = @Filter_VerkehrsNr)
+    GROUP BY d.VerkehrsNr_Absender
+END
+GO
+-- Fills the finder's delivery notes of this installation: the notes not yet processed fetched in
+-- the period, with their sender ('*': every sender).
+CREATE PROCEDURE ELS_Finder_LieferscheineErzeugen @ProgId VARCHAR(50), @VonDatum DATETIME, @BisDatum DATETIME, @Filter_VerkehrsNr VARCHAR(50)
+AS
+BEGIN
+    DELETE FROM ELS_Finder_Lieferscheine WHERE ProgID = @ProgId
+    INSERT INTO ELS_Finder_Lieferscheine (ProgID, ELSID, Verarbeiten, AbholDatum, LieferscheinNr, Lieferant, VerkehrsNr, Dateiname, StatusNr)
+    SELECT @ProgId, k.ELSID, MIN(CAST(d.verarbeiten AS INT)), k.AbholDatum, k.LieferscheinNr, MAX(l.SuchName), MAX(d.VerkehrsNr_Absender), k.Dateiname, 0
+    FROM Artikel_ELS_Kopf k INNER JOIN Artikel_ELS_Detail d ON d.ELSID = k.ELSID
+    LEFT JOIN SArtikel_LieferantVerkehrsNr l ON l.VerkehrsNr = d.VerkehrsNr_Absender
+    WHERE k.verarbeitet = 0 AND d.verarbeitet = 0 AND k.AbholDatum >= @VonDatum AND k.AbholDatum <= @BisDatum
+      AND (@Filter_VerkehrsNr = '*' OR d.VerkehrsNr_Absender = @Filter_VerkehrsNr)
+    GROUP BY k.ELSID, k.AbholDatum, k.LieferscheinNr, k.Dateiname
+END
+GO
+GO
+
+-- Register (Kasse) tables of the DSFinV-K export (075_BelletraPOS, typed DataSets in KasseDaten/): the
+-- register list, payments, closings and TSE signatures; the receipt tables above get the columns
+-- that the register TableAdapters read.
+ALTER TABLE [dbo].[KassenBelege] ADD [KassiererNummer] INT NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [Bemerkung] NVARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [RechnungNr] VARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [Kundensuchname] NVARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [ZahlungsZeit] DATETIME NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [Geparkt] BIT NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [Storniert] BIT NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [Storno] BIT NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [Nachlass_Proz] FLOAT NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [Nachlass_DM] FLOAT NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [StornoBemerkung] NVARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [Initialien] NVARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [LetzterAbgleich] DATETIME NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [Gebucht] BIT NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [BuchungsDatum] DATETIME NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [ZahlungsBetrag] FLOAT NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [ÜbergabeBetrag] FLOAT NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [RückgabeBetrag] FLOAT NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [Skonto] FLOAT NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [ZahlungsArt] SMALLINT NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [GiroKontoNr] VARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [BLZ] VARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [BelegArt] TINYINT NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [Konto_Inhaber] VARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [Gesellschaft] VARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [Zeitmarke] ROWVERSION NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [IBAN] VARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [BIC] VARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [ÜbergabeBetrag2] FLOAT NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [ZahlungsArt2] TINYINT NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [AbschlussGebucht] BIT NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [RechnungsBetrag] FLOAT NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [RechnungsNummer] NVARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [Gegenkonto] NVARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [WurdeEingezogen] BIT NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [Beleg_VorgangsArt] VARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [DSGVO_Daten] NVARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [TransactionGuid] NVARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[KassenBelege] ADD [Abschluss_FK] INT NULL;
+GO
+ALTER TABLE [dbo].[KassenVorgänge] ADD [ArtikelNummer] NVARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [Bezeichnung] NTEXT NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [Beschreibung] NTEXT NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [Gesamt] FLOAT NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [Datum] DATETIME NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [LagerNummer] NVARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [MWSt] NVARCHAR(1) NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [NichtImLager] BIT NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [VorgangsArtikel] BIT NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [Rabatt] FLOAT NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [ReservierungsNummer] NVARCHAR(12) NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [Lager] INT NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [Vk2] FLOAT NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [BestandNachVK] FLOAT NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [LetzterAbgleich] DATETIME NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [LagerBereitsGebucht] BIT NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [GutscheinVonKasse] INT NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [LG_Buch_Übertragen] BIT NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [VonVerlag] BIT NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [FiBu_Konto] VARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [ReservierungsArt] INT NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [Zeitmarke] ROWVERSION NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [Gebucht] BIT NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [MwstSatz] FLOAT NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [GutscheinVonFilialNr] INT NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [HKZ] NVARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [BestellNr] NVARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [Skonto] FLOAT NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [NettoVK] FLOAT NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [Ek] FLOAT NULL;
+ALTER TABLE [dbo].[KassenVorgänge] ADD [DSGVO_Daten] NVARCHAR(MAX) NULL;
+GO
+IF OBJECT_ID(N'Kassen') IS NULL
+CREATE TABLE [dbo].[Kassen] (
+    [KassenNr] INT NOT NULL,
+    [KassenName] NVARCHAR(MAX) NULL,
+    [AnfangsBestand] FLOAT NULL,
+    [AktuellerBestand] FLOAT NULL,
+    [EndBestand] FLOAT NULL,
+    [ClientGuid] NVARCHAR(MAX) NULL,
+    [SerienNummer] NVARCHAR(MAX) NULL,
+    CONSTRAINT [PK_Kassen] PRIMARY KEY ([KassenNr])
+);
+GO
+IF OBJECT_ID(N'Kassenzahlungen') IS NULL
+CREATE TABLE [dbo].[Kassenzahlungen] (
+    [KassenNr] INT NOT NULL,
+    [BelegNr] INT NOT NULL,
+    [LfdNr] INT NOT NULL,
+    [Bemerkung] NVARCHAR(MAX) NULL,
+    [ZahlungsBetrag] FLOAT NULL,
+    [ÜbergabeBetrag] FLOAT NULL,
+    [RückgabeBetrag] FLOAT NULL,
+    [ScheckNr] NVARCHAR(MAX) NULL,
+    [GiroKontoNr] NVARCHAR(MAX) NULL,
+    [BLZ] NVARCHAR(MAX) NULL,
+    [KartenZahl] NVARCHAR(MAX) NULL,
+    [CCNummer] NVARCHAR(MAX) NULL,
+    [Gesellschaft] NVARCHAR(MAX) NULL,
+    [ZahlungsArt] TINYINT NULL,
+    [VorgangsArt] NVARCHAR(MAX) NULL,
+    [Skonto] FLOAT NULL,
+    [SkontoBetrag] FLOAT NULL,
+    [Konto_Inhaber] NVARCHAR(MAX) NULL,
+    [Datum] DATETIME NULL,
+    [DSGVO_Daten] NVARCHAR(MAX) NULL,
+    [LetzterAbgleich] DATETIME NULL,
+    [Easyzvt_Haendlerbeleg] VARCHAR(MAX) NULL,
+    [Easyzvt_Drucktext] VARCHAR(MAX) NULL,
+    [Easyzvt_BelegNr] VARCHAR(MAX) NULL,
+    [Easyzvt_HaendlerbelegOptional] BIT NOT NULL,
+    CONSTRAINT [PK_Kassenzahlungen] PRIMARY KEY ([KassenNr], [BelegNr], [LfdNr])
+);
+GO
+-- Kasse_AbschlussDaten (register closings; typed DataSet in 075_BelletraPOS)
+IF OBJECT_ID(N'dbo.Kasse_AbschlussDaten') IS NULL
+CREATE TABLE [dbo].[Kasse_AbschlussDaten] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [TarExportID] NVARCHAR(MAX) NULL,
+    [Kasse] INT NULL,
+    [AbschlussNr] INT NULL,
+    [AbschlussID] NVARCHAR(MAX) NULL,
+    [Bar] FLOAT NULL,
+    [Lastschriften_Ist] FLOAT NULL,
+    [Lastschriften_Soll] FLOAT NULL,
+    [Bücherschecks_Ist] FLOAT NULL,
+    [Bücherschecks_Soll] FLOAT NULL,
+    [Kreditkarten_Ist] FLOAT NULL,
+    [Kreditkarten_Soll] FLOAT NULL,
+    [Telecash_Ist] FLOAT NULL,
+    [Teleash_Soll] FLOAT NULL,
+    [Anfang] FLOAT NULL,
+    [Ist] FLOAT NULL,
+    [Soll] FLOAT NULL,
+    [Differenz] FLOAT NULL,
+    [Abschöpfung] FLOAT NULL,
+    [Vortrag] FLOAT NULL,
+    [Einzahlungen] FLOAT NULL,
+    [Auszahlungen] FLOAT NULL,
+    [Gutscheine] FLOAT NULL,
+    [Gutschriften] FLOAT NULL,
+    [Umsatz_Voll] FLOAT NULL,
+    [Umsatz_Halb] FLOAT NULL,
+    [Umsatz_Ohne] FLOAT NULL,
+    [BezahlteRechnungen] FLOAT NULL,
+    [AnzahlKunden] FLOAT NULL,
+    [LadenUmsatz] FLOAT NULL,
+    [BesorgungsUmsatz] FLOAT NULL,
+    [Geändert] INT NULL,
+    [LetzteÄnderung] DATETIME NULL,
+    [Bemerkung] NVARCHAR(MAX) NULL,
+    [Zeitmarke] ROWVERSION,
+    [VonDatum] DATETIME NULL,
+    [BisDatum] DATETIME NULL,
+    [Kassierer] INT NULL,
+    [TeleCash_soll] FLOAT NULL,
+    [Gebucht] BIT NULL,
+    [Auszahlungen_Voll] FLOAT NULL,
+    [Auszahlungen_Halb] FLOAT NULL,
+    [Auszahlungen_Ohne] FLOAT NULL,
+    [Cent_1Anz] INT NULL,
+    [Cent_2Anz] INT NULL,
+    [Cent_5Anz] INT NULL,
+    [Cent_10Anz] INT NULL,
+    [Cent_20Anz] INT NULL,
+    [Cent_50Anz] INT NULL,
+    [Euro_1Anz] INT NULL,
+    [Euro_2Anz] INT NULL,
+    [Euro_5Anz] INT NULL,
+    [Euro_10Anz] INT NULL,
+    [Euro_20Anz] INT NULL,
+    [Euro_50Anz] INT NULL,
+    [Euro_100Anz] INT NULL,
+    [Euro_200Anz] INT NULL,
+    [Euro_500Anz] INT NULL,
+    [Cent_1Anz_Rolle] INT NULL,
+    [Cent_2Anz_Rolle] INT NULL,
+    [Cent_5Anz_Rolle] INT NULL,
+    [Cent_10Anz_Rolle] INT NULL,
+    [Cent_50Anz_Rolle] INT NULL,
+    [Euro_1Anz_Rolle] INT NULL,
+    [Euro_2Anz_Rolle] INT NULL,
+    [Lastschriften_Anz] INT NULL,
+    [Kreditkarten_Anz] INT NULL,
+    [Telecash_Anz] INT NULL,
+    [Bücherschecks_Anz] INT NULL,
+    [BelegDatum] DATETIME NULL,
+    [Cent_20Anz_Rolle] INT NULL,
+    [PruefProtokoll] NVARCHAR(MAX) NULL,
+    [Telecash_Voll] FLOAT NULL,
+    [Telecash_Halb] FLOAT NULL,
+    [Telecash_Null] FLOAT NULL,
+    [Kredit_Voll] FLOAT NULL,
+    [Kredit_Halb] FLOAT NULL,
+    [Kredit_Null] FLOAT NULL,
+    [Bar_Gutschriften] FLOAT NULL,
+    [Bar_Gutscheine] FLOAT NULL,
+    [Bar_Null] FLOAT NULL,
+    [Bar_Rechnungen] FLOAT NULL,
+    [Bar_Halb] FLOAT NULL,
+    [Bar_Voll] FLOAT NULL,
+    [Kredit_Gutschriften] FLOAT NULL,
+    [Kredit_Gutscheine] FLOAT NULL,
+    [Kredit_Rechnungen] FLOAT NULL,
+    [Telecash_Gutschriften] FLOAT NULL,
+    [Telecash_Gutscheine] FLOAT NULL,
+    [Telecash_Rechnungen] FLOAT NULL,
+    [Maestro_Gutschriften] FLOAT NULL,
+    [Maestro_Gutscheine] FLOAT NULL,
+    [Maestro_Rechnungen] FLOAT NULL,
+    [Maestro_Null] FLOAT NULL,
+    [Maestro_Halb] FLOAT NULL,
+    [Maestro_Voll] FLOAT NULL,
+    [Maestro_Anz] FLOAT NULL,
+    [Maestro_Soll] FLOAT NULL,
+    [Maestro_Ist] FLOAT NULL,
+    [RabattBetrag_Voll] FLOAT NULL,
+    [RabattBetrag_Halb] FLOAT NULL,
+    [RabattBetrag_Ohne] FLOAT NULL
+);
+GO
+IF OBJECT_ID(N'Kasse_TSE_Daten') IS NULL
+CREATE TABLE [dbo].[Kasse_TSE_Daten] (
+    [KassenNr] INT NOT NULL,
+    [BelegNr] INT NOT NULL,
+    [TransaktionsGUID] NVARCHAR(50) NOT NULL,
+    [TseGuid] NVARCHAR(50) NULL,
+    [Transaktionsnummer] INT NULL,
+    [Start] DATETIME NULL,
+    [Ende] DATETIME NULL,
+    [Signatur] NVARCHAR(MAX) NULL,
+    [Signatur_Counter] BIGINT NULL,
+    CONSTRAINT [PK_Kasse_TSE_Daten] PRIMARY KEY ([KassenNr], [BelegNr], [TransaktionsGUID])
+);
+GO
+IF OBJECT_ID(N'Kasse_TSE_Kopf') IS NULL
+CREATE TABLE [dbo].[Kasse_TSE_Kopf] (
+    [TseGUID] NVARCHAR(50) NOT NULL PRIMARY KEY,
+    [TseInternalVersionNumber] INT NULL
+);
+GO

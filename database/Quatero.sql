@@ -4884,3 +4884,63 @@ CREATE TABLE KT_ABA_ZEITRAUM (
     [Beschreibung] NVARCHAR(50) NULL
 );
 GO
+
+-- Artikel_HeatingLabel (typed DataSet tblArtikel_HeatingLabel in 051_QuateroProjektRegieauftragBasis): the
+-- heating-label product data of an article.
+CREATE TABLE [dbo].[Artikel_HeatingLabel] (
+    [Nummer] INT NOT NULL PRIMARY KEY,
+    [HKZ] NVARCHAR(10) NULL, [BestellNr] NVARCHAR(50) NULL, [LieferantID] NVARCHAR(50) NULL,
+    [ProduktNummer] NVARCHAR(50) NULL, [ProdutkTyp] TINYINT NULL)
+GO
+-- Heating-label code lists read by 057's HeatingLabelCodeliste (ID, Code as in the XML, text).
+CREATE TABLE [dbo].[HeatingLabel_Anlagenfunktionen] ([ID] INT NOT NULL PRIMARY KEY, [Code] NVARCHAR(50) NOT NULL, [Beschreibung] NVARCHAR(255) NULL)
+GO
+CREATE TABLE [dbo].[HeatingLabel_Anlagetypen] ([ID] INT NOT NULL PRIMARY KEY, [Code] NVARCHAR(50) NOT NULL, [Beschreibung] NVARCHAR(255) NULL)
+GO
+CREATE TABLE [dbo].[HeatingLabel_Lastprofile] ([ID] INT NOT NULL PRIMARY KEY, [Code] NVARCHAR(50) NOT NULL, [Beschreibung] NVARCHAR(255) NULL)
+GO
+CREATE TABLE [dbo].[HeatingLabel_Einbausituationen] ([ID] INT NOT NULL PRIMARY KEY, [Code] NVARCHAR(50) NOT NULL, [Beschreibung] NVARCHAR(255) NULL)
+GO
+
+-- Kleinteil_SonstDaten (typed DataSet tblKleinteil_SonstDaten in 054_QuateroRegieauftragDatenzugriff): an
+-- order's further values, one row per order, status, key and value kind (WertID).
+IF OBJECT_ID('Kleinteil_SonstDaten') IS NULL
+CREATE TABLE [dbo].[Kleinteil_SonstDaten] (
+    [AuftragNr] NVARCHAR(20) NOT NULL,
+    [Status] INT NOT NULL,
+    [SonstKey] NVARCHAR(50) NOT NULL,
+    [WertID] INT NOT NULL,
+    [Wert] NVARCHAR(MAX) NULL,
+    CONSTRAINT [PK_Kleinteil_SonstDaten] PRIMARY KEY ([AuftragNr], [Status], [SonstKey], [WertID])
+);
+GO
+
+-- Small-order tables written from 054_QuateroRegieauftragDatenzugriff's callers (typed DataSets
+-- tblKleinteil_Positionen_HL, tblKleinteilElemente_SonstDaten, tblKleinteil_MWSTSaetze,
+-- tblKT_ABA_Attachments, tblKT_ErteiltNamen): an order line's heating-label data, a line's further
+-- values, an order's VAT rates, appointment attachments to send, and the names an order is placed by.
+IF OBJECT_ID('Kleinteil_Positionen_HL') IS NULL
+CREATE TABLE [dbo].[Kleinteil_Positionen_HL] (
+    [KopfNummer] NVARCHAR(20) NOT NULL, [LaufendeNummer] INT NOT NULL, [HeizungslabelRelevant] BIT NULL,
+    [Produkttyp] TINYINT NULL, [LieferantenID] NVARCHAR(50) NULL, [Produktnummer] NVARCHAR(50) NULL, [GTIN] NVARCHAR(50) NULL,
+    CONSTRAINT [PK_Kleinteil_Positionen_HL] PRIMARY KEY ([KopfNummer], [LaufendeNummer]));
+GO
+IF OBJECT_ID('KleinteilElemente_SonstDaten') IS NULL
+CREATE TABLE [dbo].[KleinteilElemente_SonstDaten] (
+    [KopfNummer] NVARCHAR(20) NOT NULL, [LfdZaehler] INT NOT NULL, [LfdNr] SMALLINT NOT NULL, [WertID] INT NOT NULL,
+    [Wert] NVARCHAR(MAX) NULL, CONSTRAINT [PK_KleinteilElemente_SonstDaten] PRIMARY KEY ([KopfNummer], [LfdZaehler], [LfdNr]));
+GO
+IF OBJECT_ID('Kleinteil_MWSTSaetze') IS NULL
+CREATE TABLE [dbo].[Kleinteil_MWSTSaetze] (
+    [KopfNummer] NVARCHAR(20) NOT NULL, [MWSTID] INT NOT NULL, [Satz] FLOAT NULL, [GegenKonto] NVARCHAR(20) NULL,
+    CONSTRAINT [PK_Kleinteil_MWSTSaetze] PRIMARY KEY ([KopfNummer], [MWSTID]));
+GO
+IF OBJECT_ID('KT_ABA_Attachments') IS NULL
+CREATE TABLE [dbo].[KT_ABA_Attachments] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProgID] NVARCHAR(50) NULL, [Nummer] NVARCHAR(255) NULL,
+    [AuftragGUID] NVARCHAR(50) NULL, [Gesendet] BIT NULL);
+GO
+IF OBJECT_ID('KT_ErteiltNamen') IS NULL
+CREATE TABLE [dbo].[KT_ErteiltNamen] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Name] NVARCHAR(100) NULL);
+GO

@@ -78,9 +78,9 @@ Public Class VorgabeWpfCheckBox
             ' With VorgabeLoadAndSaveValues False, IsChecked keeps whatever the caller set. The
             ' definition and info text are still loaded.
             If VorgabeLoadAndSaveValues Then
-                If VorgabeTyp = VorgabeType.Vorgabe Then
+                If VorgabeTyp = VorgabeType.GlobalValue Then
                     IsChecked = VorgabeBool.GetVorgabewert(VorgabeKey, UtilBool.NZ(VorgabeDefaultValue))
-                ElseIf VorgabeTyp = VorgabeType.Programm Then
+                ElseIf VorgabeTyp = VorgabeType.BELLETRA_GlobalLocalValue Then
                     ' Program-wide settings are addressed by program id plus the section name as
                     ' text.
                     IsChecked = CBool(GlobalLocalVorgabe.GetSetting(GlobalVar.ProgID, VorgabeRegistrySection.ToString(), VorgabeKey, UtilBool.NZ(VorgabeDefaultValue)))
@@ -100,9 +100,9 @@ Public Class VorgabeWpfCheckBox
             ' True default gives ValueText "-1" and DefaultValue "-1".
             Dim DefaultValue As String = IIf(UtilBool.NZ(VorgabeDefaultValue), -1, 0)
             Dim ValueText As String = IIf(IsChecked, -1, 0)
-            If VorgabeTyp = VorgabeType.Vorgabe Then
+            If VorgabeTyp = VorgabeType.GlobalValue Then
                 Vorgabe.SaveVorgabewert(VorgabeKey, ValueText, DefaultValue)
-            ElseIf VorgabeTyp = VorgabeType.Programm Then
+            ElseIf VorgabeTyp = VorgabeType.BELLETRA_GlobalLocalValue Then
                 ' This path takes no default value.
                 GlobalLocalVorgabe.SubSaveSetting(GlobalVar.ProgID, VorgabeRegistrySection.ToString(), VorgabeKey, ValueText)
             Else

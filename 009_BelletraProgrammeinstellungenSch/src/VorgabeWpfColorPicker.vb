@@ -48,7 +48,7 @@ Public Class VorgabeWpfColorPicker
     ''' once more.
     ''' </summary>
     Public Sub LoadVorgabewert(MouseEnterEvent As Input.MouseEventHandler, MouseLeaveEvent As Input.MouseEventHandler) Implements IVorgabeWpfControl.LoadVorgabewert
-        If IsStringLeer(VorgabeKey) = False Then
+        If UtilString.IsStringLeer(VorgabeKey) = False Then
             Dim VorgabeDefinition = Quatero.Basis.Vorgaben.VorgabeDefinition.GetDefinition(VorgabeKey, VorgabeTyp, VorgabeRegistrySection)
 
             ' Only Nothing is replaced by the definition's values. An empty string set on the
@@ -59,20 +59,20 @@ Public Class VorgabeWpfColorPicker
             VorgabeInfoText = VorgabeWpfControlHelper.FormatInfoText(VorgabeTyp, VorgabeInfoText)
 
             Dim Value As String
-            If VorgabeTyp = VorgabeType.Programm Then
+            If VorgabeTyp = VorgabeType.GlobalValue Then
                 Value = VorgabeStr.GetVorgabewert(VorgabeKey, VorgabeDefaultValue)
             Else
                 Value = RegistryStr.GetSetting(VorgabeRegistrySection, VorgabeKey, VorgabeDefaultValue)
             End If
 
-            If IsStringLeer(Value) = False Then
+            If UtilString.IsStringLeer(Value) = False Then
                 Select Case Me.VorgabeColorFormat
                     Case VorgabeWpfColorPickerValueFormat.HexColorFormat
                         ' Accepts the #AARRGGBB text written by SaveVorgabewert. A string
                         ' ColorConverter cannot parse throws here and ends the load.
                         Me.SelectedColor = Media.ColorConverter.ConvertFromString(Value)
 
-                        If IsStringLeer(VorgabeDefaultValue) = False Then
+                        If UtilString.IsStringLeer(VorgabeDefaultValue) = False Then
                             Me.DefaultColor = Media.ColorConverter.ConvertFromString(VorgabeDefaultValue)
                         End If
 
@@ -99,7 +99,7 @@ Public Class VorgabeWpfColorPicker
     End Sub
 
     Public Sub SaveVorgabewert() Implements IVorgabeWpfControl.SaveVorgabewert
-        If IsStringLeer(VorgabeKey) = False Then
+        If UtilString.IsStringLeer(VorgabeKey) = False Then
             Dim Value As String = ""
 
             Select Case Me.VorgabeColorFormat
@@ -114,7 +114,7 @@ Public Class VorgabeWpfColorPicker
                     Value = System.Drawing.ColorTranslator.ToWin32(color)
             End Select
 
-            If VorgabeTyp = VorgabeType.Programm Then
+            If VorgabeTyp = VorgabeType.GlobalValue Then
                 VorgabeStr.SaveVorgabewert(VorgabeKey, Value, VorgabeDefaultValue)
             Else
                 RegistryStr.SaveSetting(VorgabeRegistrySection, VorgabeKey, Value, VorgabeDefaultValue)

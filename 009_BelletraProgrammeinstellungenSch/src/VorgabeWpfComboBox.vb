@@ -57,7 +57,7 @@ Public Class VorgabeWpfComboBox
                 Dim SaveValue As String
                 ' Only Vorgabe is read from stored defaults. Every other type, including Programm,
                 ' is read from the registry.
-                If VorgabeTyp = VorgabeType.Vorgabe Then
+                If VorgabeTyp = VorgabeType.GlobalValue Then
                     SaveValue = VorgabeStr.GetVorgabewert(VorgabeKey, VorgabeDefaultValue)
                 Else
                     SaveValue = RegistryStr.GetSetting(VorgabeRegistrySection, VorgabeKey, VorgabeDefaultValue)
@@ -94,7 +94,7 @@ Public Class VorgabeWpfComboBox
                 SaveValue = SelectedValue
             End If
 
-            If VorgabeTyp = VorgabeType.Vorgabe Then
+            If VorgabeTyp = VorgabeType.GlobalValue Then
                 VorgabeStr.SaveVorgabewert(VorgabeKey, SaveValue, VorgabeDefaultValue)
             Else
                 RegistryStr.SaveSetting(VorgabeRegistrySection, VorgabeKey, SaveValue, VorgabeDefaultValue)

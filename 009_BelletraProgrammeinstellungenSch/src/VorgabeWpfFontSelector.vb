@@ -62,7 +62,7 @@ Public Class VorgabeWpfFontSelector
 
             ' Vorgabe reads program defaults, and any other type reads from the registry section.
             ' Style is stored as an integer, so its string default goes through UtilInt.NZ.
-            If VorgabeTyp = VorgabeType.Vorgabe Then
+            If VorgabeTyp = VorgabeType.GlobalValue Then
                 Me.SelectedFontName = VorgabeStr.GetVorgabewert(VorgabeKeySchriftName, VorgabeDefaultValueSchriftName)
                 Me.SelectedFontSize = VorgabeStr.GetVorgabewert(VorgabeKeySchriftSize, VorgabeDefaultValueSchriftSize)
                 Me.SelectedFontStyle = VorgabeInt.GetVorgabewert(VorgabeKeySchriftStyle, UtilInt.NZ(VorgabeDefaultValueSchriftStyle))
@@ -82,7 +82,7 @@ Public Class VorgabeWpfFontSelector
     ''' </summary>
     Sub SaveVorgabewert() Implements IVorgabeWpfControl.SaveVorgabewert
         If UtilString.IsStringLeer(VorgabeKeySchriftName) = False AndAlso UtilString.IsStringLeer(VorgabeKeySchriftSize) = False AndAlso UtilString.IsStringLeer(VorgabeKeySchriftStyle) = False Then
-            If VorgabeTyp = VorgabeType.Vorgabe Then
+            If VorgabeTyp = VorgabeType.GlobalValue Then
                 VorgabeStr.SaveVorgabewert(VorgabeKeySchriftName, Me.SelectedFontName, VorgabeDefaultValueSchriftName)
                 VorgabeStr.SaveVorgabewert(VorgabeKeySchriftSize, Me.SelectedFontSize, VorgabeDefaultValueSchriftSize)
                 VorgabeInt.SaveVorgabewert(VorgabeKeySchriftStyle, UtilInt.NZ(Me.SelectedFontStyle), UtilInt.NZ(VorgabeDefaultValueSchriftStyle))

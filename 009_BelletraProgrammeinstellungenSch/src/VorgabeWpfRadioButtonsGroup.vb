@@ -49,7 +49,7 @@ Public Class VorgabeWpfRadioButtonsGroup
             VorgabeInfoText = VorgabeWpfControlHelper.FormatInfoText(VorgabeTyp, VorgabeInfoText)
             ' There is no VorgabeLoadAndSaveValues switch here. With a key present, the selection
             ' is always replaced by the stored value.
-            If VorgabeTyp = VorgabeType.Vorgabe Then
+            If VorgabeTyp = VorgabeType.GlobalValue Then
                 EvrovanSelectedRadioButtonsValue = VorgabeStr.GetVorgabewert(VorgabeKey, VorgabeDefaultValue)
             Else
                 EvrovanSelectedRadioButtonsValue = RegistryStr.GetSetting(VorgabeRegistrySection, VorgabeKey, VorgabeDefaultValue)
@@ -62,7 +62,7 @@ Public Class VorgabeWpfRadioButtonsGroup
 
     Public Sub SaveVorgabewert() Implements IVorgabeWpfControl.SaveVorgabewert
         If UtilString.IsStringLeer(VorgabeKey) = False Then
-            If VorgabeTyp = VorgabeType.Vorgabe Then
+            If VorgabeTyp = VorgabeType.GlobalValue Then
                 ' Only Vorgabe goes to stored defaults. All other types, including Programm, go to
                 ' the registry.
                 VorgabeInt.SaveVorgabewert(VorgabeKey, EvrovanSelectedRadioButtonsValue, VorgabeDefaultValue)

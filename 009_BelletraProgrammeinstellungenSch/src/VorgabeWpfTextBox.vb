@@ -67,7 +67,7 @@ Public Class VorgabeWpfTextBox
     ''' VorgabeKey is empty.
     ''' </summary>
     Public Sub LoadVorgabewert(MouseEnterEvent As Input.MouseEventHandler, MouseLeaveEvent As Input.MouseEventHandler) Implements IVorgabeWpfControl.LoadVorgabewert
-        If IsStringLeer(VorgabeKey) = False Then
+        If UtilString.IsStringLeer(VorgabeKey) = False Then
             _VorgabeDefinition = VorgabeDefinition.GetDefinition(VorgabeKey, VorgabeTyp, VorgabeRegistrySection)
 
             ' Only Nothing takes the definition's values. An empty string set on the control is
@@ -78,9 +78,9 @@ Public Class VorgabeWpfTextBox
             VorgabeInfoText = VorgabeWpfControlHelper.FormatInfoText(VorgabeTyp, VorgabeInfoText)
 
             If VorgabeLoadAndSaveValues Then
-                If VorgabeTyp = VorgabeType.Programm Then
+                If VorgabeTyp = VorgabeType.GlobalValue Then
                     Me.Text = GetFormatted(VorgabeStr.GetVorgabewert(VorgabeKey, VorgabeDefaultValue))
-                ElseIf VorgabeTyp = VorgabeType.Global_Lokal Then
+                ElseIf VorgabeTyp = VorgabeType.BELLETRA_GlobalLocalValue Then
                     Me.Text = GetFormatted(GlobalLocalVorgabe.GetSetting(GlobalVar.ProgID, VorgabeRegistrySection, VorgabeKey, UtilString.NZ(VorgabeDefaultValue)))
                 Else
                     Me.Text = GetFormatted(RegistryStr.GetSetting(VorgabeRegistrySection, VorgabeKey, VorgabeDefaultValue))
@@ -97,10 +97,10 @@ Public Class VorgabeWpfTextBox
     ''' box and substitute the last loaded value.
     ''' </summary>
     Public Sub SaveVorgabewert() Implements IVorgabeWpfControl.SaveVorgabewert
-        If IsStringLeer(VorgabeKey) = False AndAlso VorgabeLoadAndSaveValues Then
-            If VorgabeTyp = VorgabeType.Programm Then
+        If UtilString.IsStringLeer(VorgabeKey) = False AndAlso VorgabeLoadAndSaveValues Then
+            If VorgabeTyp = VorgabeType.GlobalValue Then
                 VorgabeStr.SaveVorgabewert(VorgabeKey, GetUnformatted(Me.Text), VorgabeDefaultValue)
-            ElseIf VorgabeTyp = VorgabeType.Global_Lokal Then
+            ElseIf VorgabeTyp = VorgabeType.BELLETRA_GlobalLocalValue Then
                 ' This branch passes no default value to the store, unlike the other two.
                 GlobalLocalVorgabe.SubSaveSetting(GlobalVar.ProgID, VorgabeRegistrySection, VorgabeKey, GetUnformatted(Me.Text))
             Else
@@ -311,7 +311,7 @@ Public Class VorgabeWpfTextBox
     ''' LoadVorgabewert there is no definition and therefore no label.
     ''' </summary>
     Private Sub ShowValidationMsgBox(Msg As String)
-        If _VorgabeDefinition IsNot Nothing AndAlso IsStringLeer(_VorgabeDefinition.Bezeichnung) = False Then
+        If _VorgabeDefinition IsNot Nothing AndAlso UtilString.IsStringLeer(_VorgabeDefinition.Bezeichnung) = False Then
             Msg = $"Feld '{_VorgabeDefinition.Bezeichnung}'" & vbCrLf & vbCrLf & Msg
         End If
 

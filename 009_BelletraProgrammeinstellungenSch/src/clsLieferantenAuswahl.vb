@@ -1,5 +1,5 @@
-Imports Belletra.Basis.tblAdressen
-Imports Belletra.Basis.tblAdressenTableAdapters
+Imports Quatero.Basis.DataSets.tblAdressen
+Imports Quatero.Basis.DataSets.tblAdressenTableAdapters
 Imports Quatero.Basis.WPF
 
 Public Class clsLieferantenAuswahl
@@ -22,9 +22,9 @@ Public Class clsLieferantenAuswahl
         End If
         Select Case AdrGruppe
             Case 1
-                dtAdressenTable = objAdressenAdapter.GetDataKunden
+                dtAdressenTable = objAdressenAdapter.GetDataByGruppe(1)
             Case 3
-                dtAdressenTable = objAdressenAdapter.GetDataLieferanten
+                dtAdressenTable = objAdressenAdapter.GetDataByGruppe(3)
         End Select
         ' Assigning through the property notifies bindings. The same view is also returned to
         ' the caller.

@@ -64,11 +64,11 @@ public class InteropStart : InteropStart._InteropStart
 		public void init(string RegistryFirma="dordeRel-Buch")
 		{
       // zu Beginn festlegen, Systemmodus ist dordeRel
-      App.Softwarehaus = (byte)Softwarehaus.B4Bit;
-		// A LIVE mode already set is kept; a missing mode or any other mode is replaced with
-		// LOCAL/NORMAL.
-		if (App.ProgrammModus == null || !App.ProgrammModus.ProgrammNetModus.Equals(ProgrammNetModusTyp.LIVE))
-				App.ProgrammModus = new ProgrammModus(ProgrammNetModusTyp.LOCAL, ProgrammModulModusTyp.NORMAL);
+      App.Softwarehaus = (byte)Quatero.Basis.Datentypen.BaseSoftwarehausOption.QuaveTix;
+		// A Web mode already set is kept; a missing mode or any other mode is replaced with
+		// Lokal/Standard.
+		if (App.ProgrammModus == null || !App.ProgrammModus.ProgrammNetModus.Equals(ProgrammNetModusTyp.Web))
+				App.ProgrammModus = new ProgrammModus(ProgrammNetModusTyp.Lokal, ProgrammModulModusTyp.Standard);
 
       //RegistryFirma fürs Registry festlegen
       RegistryStr.RegistryFirma = RegistryFirma;

@@ -1,4 +1,4 @@
-Imports Belletra.Controls
+Imports Quatero.Controls
 
 Public Class belletraPlatzhalterBriefRTFTextBox
 

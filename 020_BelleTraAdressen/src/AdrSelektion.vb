@@ -3,7 +3,7 @@
 ''' assigned.
 ''' </summary>
 Public Class AdrSelektion
-    Public Property AdrGruppe As BelleTra.Adressen.AdrGruppe
+    Public Property AdrGruppe As BelleTra.Adressen.Allgemein.AdrGruppe
     Public Property AdrNummer As Integer
     Public Property Userdef1 As String
     Public Property Userdef2 As String

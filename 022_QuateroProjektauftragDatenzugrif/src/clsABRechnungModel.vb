@@ -17,7 +17,7 @@ Imports Quatero.Basis.evrovanProjektauftrag
 ''' RechnungNr must carry those keys along.
 ''' </summary>
 Public Class clsABRechnungModel
-    Inherits clsBaseDatenhandling
+    Inherits Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling
     Implements INotifyPropertyChanged
 
     Private objRowFilesPfad As tblAuftrag_SonstDaten.Auftrag_SonstDatenRow = Nothing

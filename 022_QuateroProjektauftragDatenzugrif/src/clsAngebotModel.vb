@@ -15,7 +15,7 @@ Imports Quatero.Basis.Datenbank
 ''' order's SonstDaten rows under Status 20 and this quote's NACHTRKZ.
 ''' </summary>
 Public Class clsAngebotModel
-    Inherits clsBaseDatenhandling
+    Inherits Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling
     Implements INotifyPropertyChanged
 
     Dim objRowFilesPfad As tblAuftrag_SonstDaten.Auftrag_SonstDatenRow = Nothing

@@ -191,6 +191,21 @@ Public Class clsAufmassBlaetterCollection
 
     End Sub
 
+    ''' <summary>One new sheet row a number; the rows go to the database with SaveDataTableToDB.</summary>
+    Public Overrides Function InsertPositionInDB(LfdNummer() As String, Zeilentyp As Integer) As Collection(Of clsBasePosition)
+        Dim NewPosCol As New Collection(Of clsBasePosition)
+        For Each Nr As String In LfdNummer
+            NewPosCol.Add(CreatePosition(True))
+        Next
+        Return NewPosCol
+    End Function
+
+    Public Overrides Function PosEqualsDataRow(Pos As clsBasePosition, Row As DataRow) As Boolean
+        Dim PosAufmass As clsAufmassBlatt = TryCast(Pos, clsAufmassBlatt)
+        Return PosAufmass IsNot Nothing AndAlso PosAufmass.objRow Is Row
+    End Function
+
+
     ''' <summary>
     ''' Deletes the row and saves the table at once. A sheet without a row is left alone.
     ''' </summary>

@@ -121,6 +121,26 @@ Public Class clsAufmassMengenCollection
 
     Public Overrides Sub NeuNummerieren()
     End Sub
+
+    ''' <summary>One new quantity row a number; the rows go to the database with SaveDataTableToDB.</summary>
+    Public Overrides Function InsertPositionInDB(LfdNummer() As String, Zeilentyp As Integer) As Collection(Of Basis.Datentypen.clsBasePosition)
+        Dim NewPosCol As New Collection(Of Basis.Datentypen.clsBasePosition)
+        For Each Nr As String In LfdNummer
+            NewPosCol.Add(CreatePosition(True))
+        Next
+        Return NewPosCol
+    End Function
+
+    Public Overrides Sub DeleteFromDataTable(Pos As Basis.Datentypen.clsBasePosition)
+        Dim objPos As clsAufmassPosition = TryCast(Pos, clsAufmassPosition)
+        If objPos IsNot Nothing AndAlso objPos.Row IsNot Nothing AndAlso objPos.Row.RowState <> DataRowState.Deleted Then objPos.Row.Delete()
+    End Sub
+
+    Public Overrides Function PosEqualsDataRow(Pos As Basis.Datentypen.clsBasePosition, Row As DataRow) As Boolean
+        Dim objPos As clsAufmassPosition = TryCast(Pos, clsAufmassPosition)
+        Return objPos IsNot Nothing AndAlso objPos.Row Is Row
+    End Function
+
 #End Region
 
 

@@ -222,7 +222,17 @@ Partial Public Class clsAuftragPosition
         End Set
     End Property
 
-    Public Overrides Property EP As Double
+    ' IProjektPosition's price per labour minute is the position's PreisProLohnMinute.
+    Private Property PreisProLohnminute1 As Double Implements IProjektPosition.PreisProLohnminute
+        Get
+            Return PreisProLohnMinute
+        End Get
+        Set(value As Double)
+            PreisProLohnMinute = value
+        End Set
+    End Property
+
+    Public Overrides Property EP As Double Implements IProjektPosition.EP
         Get
             Return MyBase.EP
         End Get

@@ -151,11 +151,11 @@ Partial Public Class clsAuftragPosition
 
     End Function
 
-    Public Overrides Function CanCopyTo(ByVal Dest As Xml.XmlNode) As Boolean
+    Public Overloads Function CanCopyTo(ByVal Dest As Xml.XmlNode) As Boolean
         Return False
     End Function
 
-    Public Overrides Function CanCopyFrom(ByVal Src As Xml.XmlNode) As Boolean
+    Public Overloads Function CanCopyFrom(ByVal Src As Xml.XmlNode) As Boolean
         Return True
     End Function
 

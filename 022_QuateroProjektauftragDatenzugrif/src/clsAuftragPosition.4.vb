@@ -301,7 +301,7 @@ Partial Public Class clsAuftragPosition
     ''' The column read depends on the status: the NACHTRKZ marker for entry and offer, the document
     ''' number for delivery, invoice and credit note, and empty otherwise.
     ''' </summary>
-    Public Overrides Property SonstKey() As String
+    Public Overrides Property SonstKey() As String Implements IProjektPosition.SonstKey
         Get
             If Me.objRow Is Nothing Then Return MyBase.SonstKey
             Select Case AuftragStatus

@@ -10,7 +10,7 @@ Imports Quatero.Basis.Datentypen
 ''' row or TempMode is on, in the private fields below.
 ''' </summary>
 Public Class clsAuftrag_Aufmaß_DateilinksEntity
-    Inherits clsBaseDatenhandling
+    Inherits Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling
     Implements INotifyPropertyChanged
 
     Public Overrides Function XMLExportDefinition(Optional ByVal Art As Integer = 0) As System.Collections.ObjectModel.Collection(Of Basis.Datentypen.clsXMLObjectPropertyConnector)

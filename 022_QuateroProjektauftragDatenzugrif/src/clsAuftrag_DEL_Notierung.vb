@@ -8,7 +8,7 @@ Imports Quatero.Basis.Datenbank
 ''' data, else from the order defaults.
 ''' </summary>
 Public Class clsAuftrag_DEL_Notierung
-    Inherits clsBaseDatenhandling
+    Inherits Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling
     Implements INotifyPropertyChanged
 
     Public Overrides Function XMLExportDefinition(Optional ByVal Art As Integer = 0) As System.Collections.ObjectModel.Collection(Of Basis.Datentypen.clsXMLObjectPropertyConnector)

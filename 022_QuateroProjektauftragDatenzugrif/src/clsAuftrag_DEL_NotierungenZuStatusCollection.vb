@@ -38,7 +38,7 @@ Public Class clsAuftrag_DEL_NotierungenZuStatusCollection
     ''' </summary>
     Public Sub New( _
     ByVal PJ As  clsProjektauftrag, _
-    Optional ByVal AAuftragStatus As  evrovanProjektauftrag.TypAuftragStatus = evrovanProjektauftrag.TypAuftragStatus.Arbeitsdaten, _
+    Optional ByVal AAuftragStatus As  evrovanProjektauftrag.TypAuftragStatus = evrovanProjektauftrag.TypAuftragStatus.StatusNichtFestgelegt, _
     Optional ByVal ASonstKey As String = "")
 
         Dim AM As New clsDELNotizMaterialienCollection

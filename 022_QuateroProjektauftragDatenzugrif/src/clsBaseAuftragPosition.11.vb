@@ -22,7 +22,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
     Dim _PauschalFremdEP As Double
 #End Region
 
-    Public Overrides Property Zeilentyp() As AuftragPositionsarten
+    Public Overrides Property Zeilentyp() As Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten
         Get
             If ValidRow() AndAlso PosAusDataTableGelöscht() = False Then
                 Zeilentyp = NZ(objRow("ZeilenTyp"))
@@ -30,7 +30,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                 Return intZeilentyp
             End If
         End Get
-        Set(ByVal value As AuftragPositionsarten)
+        Set(ByVal value As Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten)
             ' The hierarchy state is taken before the change, so the structure is refreshed
             ' when a position either becomes or stops being a hierarchy level.
             Dim Hs_war = IsHierarchiestufe
@@ -132,11 +132,11 @@ Partial Public MustInherit Class clsBaseAuftragPosition
     End Property
 
 #Region "Kennung"
-    Property ZeilentypDirekt() As AuftragPositionsarten
+    Property ZeilentypDirekt() As Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten
         Get
             Return Zeilentyp
         End Get
-        Set(ByVal value As AuftragPositionsarten)
+        Set(ByVal value As Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten)
             ' This writes the type with no bidder-mode checks, no defaults and no
             ' recalculation.
             If (objRow Is Nothing) Then

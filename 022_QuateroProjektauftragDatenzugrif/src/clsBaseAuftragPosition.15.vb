@@ -74,7 +74,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
     ''' <summary>
     ''' Hier darf jetzt TypAuftragPositionsarten verändert werden
     ''' </summary>
-    Public Sub PositionZeilentypAendern(ByVal QuellTyp As AuftragPositionsarten, ByVal Zieltyp As AuftragPositionsarten)
+    Public Sub PositionZeilentypAendern(ByVal QuellTyp As Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten, ByVal Zieltyp As Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten)
 
         If Me.Projektauftrag.MinutenProArbeitswert <= 0 Then
             ' Eine Konvertierung ist isoliert nicht möglich.

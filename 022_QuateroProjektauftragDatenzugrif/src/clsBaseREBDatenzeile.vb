@@ -51,7 +51,7 @@ Public MustInherit Class clsBaseREBDatenzeile
             dblParameterWert(i) = Quell.dblParameterWert(i)
         Next i
     End Sub
-    Public Sub CopyTo(ByVal Ziel As clsBaseREBDatenzeile)
+    Public Overloads Sub CopyTo(ByVal Ziel As clsBaseREBDatenzeile)
         AuftragNr = Ziel.AuftragNr
         BlattNr = Ziel.BlattNr
         Index = Ziel.Index

@@ -10,7 +10,7 @@ Imports Quatero.Projektauftrag.Datenzugriff.tblAuftrag_Gutschriften
 Imports Quatero.Basis.DataSets.tblAdressen
 
 Public Class clsGutschriftModel
-    Inherits clsBaseDatenhandling
+    Inherits Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling
     Implements ComponentModel.INotifyPropertyChanged
     Private objAdr1 As clsAuftragAdresse
     Private objAdr4 As clsAuftragAdresse

@@ -17,7 +17,7 @@ Partial Public Class clsPositionCollection
 #End Region
 #Region "Factory Methods"
 
-    Public Property AdapterUPos() As Object Implements Quatero.ProjektRegieauftrag.Basis.IProjektRegiePositionCollection.AdapterUPos
+    Public Property AdapterUPos() As Object
         Get
             ' The adapter is created once on first read and kept, even if AuftragStatus changes
             ' later. For statuses outside both lists it stays Nothing, and the check runs again on

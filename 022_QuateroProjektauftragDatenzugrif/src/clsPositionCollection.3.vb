@@ -194,7 +194,7 @@ Partial Public Class clsPositionCollection
         Return objPosTable
     End Function
 
-    Public ReadOnly Property PosSonstDatenTable() As tblAuftrag_Positionen_SonstDaten.Auftrag_Positionen_SonstDatenDataTable Implements IProjektRegiePositionCollection.PosSonstDatenTable
+    Public ReadOnly Property PosSonstDatenTable() As tblAuftrag_Positionen_SonstDaten.Auftrag_Positionen_SonstDatenDataTable
         Get
             ' Loaded once. If loading fails, an empty table is cached and later reads do not
             ' retry. ReloadPosSonstDatenTable refills it.
@@ -211,7 +211,7 @@ Partial Public Class clsPositionCollection
         End Get
     End Property
 
-    Public Sub ReloadPosSonstDatenTable() Implements IProjektRegiePositionCollection.ReloadPosSonstDatenTable
+    Public Sub ReloadPosSonstDatenTable()
         ' Only a table that has already been loaded is refilled, into the same instance so that
         ' holders of the reference see the new rows. Errors are ignored.
         If objPosSonstDatenTable IsNot Nothing Then
@@ -224,7 +224,7 @@ Partial Public Class clsPositionCollection
         End If
     End Sub
 
-    Public ReadOnly Property DateilinksTable() As tblAuftrag_Positionen_Dateilinks.Auftrag_Positionen_DateiLinksDataTable Implements IProjektRegiePositionCollection.DateilinksTable
+    Public ReadOnly Property DateilinksTable() As tblAuftrag_Positionen_Dateilinks.Auftrag_Positionen_DateiLinksDataTable
         Get
             ' Loaded on first access and then cached. Nothing in this class resets it.
             If objDateilinksTable Is Nothing Then objDateilinksTable = CType(Me.LoadDateilinks, tblAuftrag_Positionen_Dateilinks.Auftrag_Positionen_DateiLinksDataTable)

@@ -170,7 +170,7 @@ Partial Public Class clsPositionCollection
   ''' Without a Projektauftrag, the getters here return False or 0, and the setters ignore the
   ''' value and raise no change notification.
   ''' </summary>
-  Public Overrides Property UseArbeitswerte() As Boolean
+  Public Overrides Property UseArbeitswerte() As Boolean Implements Quatero.ProjektRegieauftrag.Basis.IProjektRegiePositionCollection.UseArbeitswerte
     Get
       If Not Projektauftrag Is Nothing Then
         Return Projektauftrag.UseArbeitswerte
@@ -186,7 +186,7 @@ Partial Public Class clsPositionCollection
     End Set
   End Property
 
-  Public Overrides Property MinutenProArbeitswert() As Double
+  Public Overrides Property MinutenProArbeitswert() As Double Implements Quatero.ProjektRegieauftrag.Basis.IProjektRegiePositionCollection.MinutenProArbeitswert
     Get
       If Not Projektauftrag Is Nothing Then
         Return Projektauftrag.MinutenProArbeitswert
@@ -202,7 +202,7 @@ Partial Public Class clsPositionCollection
     End Set
   End Property
 
-  Public Overrides Property PreisProArbeitswert() As Double
+  Public Overrides Property PreisProArbeitswert() As Double Implements Quatero.ProjektRegieauftrag.Basis.IProjektRegiePositionCollection.PreisProArbeitswert
     Get
       If Not Projektauftrag Is Nothing Then
         Return Projektauftrag.PreisProArbeitswert
@@ -232,7 +232,7 @@ Partial Public Class clsPositionCollection
     End Get
   End Property
 
-  Public Overrides Property XRechnungBedingungenPruefen() As Boolean
+  Public Overrides Property XRechnungBedingungenPruefen() As Boolean Implements Quatero.ProjektRegieauftrag.Basis.IProjektRegiePositionCollection.XRechnungBedingungenPruefen
     Get
       ' The getter is derived only from Projektauftrag and the status, and holds only for
       ' partial invoices, credit notes and final invoices.

@@ -100,7 +100,7 @@ Partial Public Class clsPositionCollection
         Next
     End Sub
 
-    Public ReadOnly Property ListePositionsfehler As ObservableCollection(Of clsPositionFehlerWarnung) Implements IProjektRegiePositionCollection.ListePositionsfehler
+    Public ReadOnly Property ListePositionsfehler As ObservableCollection(Of clsPositionFehlerWarnung)
         Get
             ' The same collection instance is cleared and refilled on every read. Bound views see
             ' Clear and Add events, and an earlier reference shows the new content.
@@ -119,7 +119,7 @@ Partial Public Class clsPositionCollection
 
     End Property
 
-    Public ReadOnly Property ListePositionsfehlerWarnungen As ObservableCollection(Of clsPositionFehlerWarnung) Implements IProjektRegiePositionCollection.ListePositionsfehlerWarnungen
+    Public ReadOnly Property ListePositionsfehlerWarnungen As ObservableCollection(Of clsPositionFehlerWarnung)
         Get
             If Me.objListePositionsfehlerWarnungen Is Nothing Then
                 Me.objListePositionsfehlerWarnungen = New ObservableCollection(Of clsPositionFehlerWarnung)
@@ -175,7 +175,7 @@ Partial Public Class clsPositionCollection
             End If
         End If
     End Sub
-    Public Overloads Function MengeLautAufmass() As Boolean Implements IProjektRegiePositionCollection.MengeLautAufmass
+    Public Overloads Function MengeLautAufmass() As Boolean
         Return AktAnzeigeMengenFeld = "MengeAufmass"
     End Function
 

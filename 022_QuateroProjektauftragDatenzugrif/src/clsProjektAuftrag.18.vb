@@ -34,7 +34,7 @@ Imports Quatero.Projektauftrag.Datenzugriff.tblAuftrag_TexteTableAdapters
 Imports Quatero.Basis.Vorgaben.clsVorgabenProjekt
 Imports Quatero.Basis.Interfaces
 Partial Public Class clsProjektauftrag
-    Inherits clsBaseDatenhandling
+    Inherits Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling
     Implements IProjektRegieVorgang, IZUGFeRDErzeugung, IZUGFeRD_DateianhangVerarbeitung
 
     ''' <summary>
@@ -304,7 +304,7 @@ Partial Public Class clsProjektauftrag
     ''' <summary>
     ''' Speichert alle veränderten Sätze der geladenen Datatable 
     ''' </summary>
-    Overrides Sub SaveChanges()
+    Overrides Sub SaveChanges() Implements IProjektRegieVorgang.SaveChanges
         ' While GoDBGesperrt is set, nothing is saved unless the order is in credit-note
         ' status.
         If GoDBGesperrt Then

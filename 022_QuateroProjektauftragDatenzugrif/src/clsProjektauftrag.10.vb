@@ -11,7 +11,7 @@ Imports Quatero.Basis.Datenbank
 Imports Quatero.Basis.evrovanProjektauftrag
 
 Partial Public Class clsProjektauftrag
-    Inherits clsBaseDatenhandling
+    Inherits Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling
     Implements IProjektRegieVorgang
     Implements quatero.Druckengine.Interfaces.IZUGFeRDErzeugung
     Implements IDisposable
@@ -71,13 +71,24 @@ Partial Public Class clsProjektauftrag
         RaiseEvent DetailVorgangGelöscht(TypAuftragStatus.StatusAngebot, NACHTRKZ)
     End Sub
 #Region "Hole Auftrag_SonstDaten zu entsprechendem Status"
-    Public Function GetSonstDatenRow(ByVal AuftragStatus As evrovanProjektauftrag.TypAuftragStatus, SonstKey As String, WertID As evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten) As tblAuftrag_SonstDaten.Auftrag_SonstDatenRow
+    Public Function GetSonstDatenRow(ByVal AuftragStatus As evrovanProjektauftrag.TypAuftragStatus, Optional SonstKey As String = "", Optional WertID As evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten = 0) As tblAuftrag_SonstDaten.Auftrag_SonstDatenRow
         ' All three keys must match. The first matching row is returned, or Nothing if none does.
         For i As Integer = 0 To DTAuftragSonstDaten.Count - 1
             Dim S As tblAuftrag_SonstDaten.Auftrag_SonstDatenRow = CType(DTAuftragSonstDaten.Rows.Item(i), tblAuftrag_SonstDaten.Auftrag_SonstDatenRow)
             If S.Status = AuftragStatus AndAlso S.SonstKey = SonstKey AndAlso S.WertID = WertID Then Return S
         Next
         Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Counterpart of GetSonstDatenRow: sets the value of the row with this status, key and kind,
+    ''' adding the row when there is none, and returns it. SaveChangesSonstDaten writes it.
+    ''' </summary>
+    Public Function SetSonstDaten(ByVal AuftragStatus As evrovanProjektauftrag.TypAuftragStatus, Optional SonstKey As String = "", Optional WertID As evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten = 0, Optional Wert As String = "") As tblAuftrag_SonstDaten.Auftrag_SonstDatenRow
+        Dim objRow As tblAuftrag_SonstDaten.Auftrag_SonstDatenRow = GetSonstDatenRow(AuftragStatus, SonstKey, WertID)
+        If objRow Is Nothing Then Return DTAuftragSonstDaten.AddAuftrag_SonstDatenRow(AuftragNr, CShort(AuftragStatus), SonstKey, WertID, Wert)
+        objRow.Wert = Wert
+        Return objRow
     End Function
 #End Region
 

@@ -37,7 +37,7 @@ Imports Quatero.Basis.Interfaces
 Imports Quatero.Basis.IxmeTo
 
 Partial Public Class clsProjektauftrag
-    Inherits clsBaseDatenhandling
+    Inherits Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling
     Implements Quatero.ProjektRegieauftrag.Basis.IProjektRegieVorgang
     Implements IZUGFeRDErzeugung
     Implements IDisposable

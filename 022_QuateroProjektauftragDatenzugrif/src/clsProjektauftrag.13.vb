@@ -12,7 +12,7 @@ Partial Public Class clsProjektauftrag
 
     'Deklarationen beinhalten Klasseneigenschaften
 
-    Public ReadOnly Property ProjektRegieVorgaben() As ProjektRegieauftrag.Basis.clsVorgaben
+    Public ReadOnly Property ProjektRegieVorgaben() As ProjektRegieauftrag.Basis.clsVorgaben Implements Quatero.ProjektRegieauftrag.Basis.IProjektRegieVorgang.ProjektRegieVorgaben
         Get
             If objProjektRegieVorgaben Is Nothing Then
                 objProjektRegieVorgaben = New ProjektRegieauftrag.Basis.clsVorgaben
@@ -132,7 +132,7 @@ Partial Public Class clsProjektauftrag
             PropertyChanged("AnzeigeSonstKey")
         End Set
     End Property
-    Public Shadows Property SonstKey As String
+    Public Shadows Property SonstKey As String Implements Quatero.ProjektRegieauftrag.Basis.IProjektRegieVorgang.SonstKey
         Get
             Select Case AuftragStatus
                 ' For offers, the key is the addendum code AktAngebotNACHTRKZ, not the offer
@@ -310,7 +310,7 @@ Partial Public Class clsProjektauftrag
 #End Region
 
 #Region "Drucktexte"
-    Public Property DruckStandardtexte() As clsDruckStandardtexte
+    Public Property DruckStandardtexte() As ProjektRegieauftrag.Basis.clsDruckStandardtexte
         Get
             ' DrucktexteLKZ is read only when the object is created. A later change takes effect
             ' only after this property is set to Nothing.
@@ -319,7 +319,7 @@ Partial Public Class clsProjektauftrag
             End If
             Return objDruckStandardtexte
         End Get
-        Set(ByVal value As clsDruckStandardtexte)
+        Set(ByVal value As ProjektRegieauftrag.Basis.clsDruckStandardtexte)
             objDruckStandardtexte = value
         End Set
     End Property
@@ -453,7 +453,7 @@ Partial Public Class clsProjektauftrag
     ''' <summary>
     ''' Integer overload for callers that only have the status as a number. It is cast to the enum.
     ''' </summary>
-    Public Property PositionenZuStatus(AAuftragStatus As Integer, ASonstKey As String, AuftragImHintergrundKalkulieren As Boolean) As Object
+    Public Property PositionenZuStatus(AAuftragStatus As Integer, ASonstKey As String, AuftragImHintergrundKalkulieren As Boolean) As Object Implements Quatero.ProjektRegieauftrag.Basis.IProjektRegieVorgang.PositionenZuStatus
         Get
             Return PositionenZuStatus(CType(AAuftragStatus, evrovanProjektauftrag.TypAuftragStatus), ASonstKey, Nothing, False, AuftragImHintergrundKalkulieren)
         End Get

@@ -197,7 +197,7 @@ Partial Public Class clsProjektauftrag
     ''' Voraussetzung: Die Connection muß bereits gesetzt sein
     ''' </remarks>
     ''' <since>1.0</since>
-    Public Function GetNeuenLfdZähler() As Integer
+    Public Function GetNeuenLfdZähler() As Integer Implements Quatero.ProjektRegieauftrag.Basis.IProjektRegieVorgang.GetNeuenLfdZähler
 
         ' Requires Connection to be set.
         GetNeuenLfdZähler = evrovanProjektauftrag.AB_GetGrösstenZählerVonAllen(Me.Connection)
@@ -517,7 +517,7 @@ Partial Public Class clsProjektauftrag
 
     ' Info für Migration Projektauftrag
     ' unter quatero.ProjektRegieauftrag.Basis/IViewKopf.vb
-    Public Property IstGaeb() As Boolean
+    Public Property IstGaeb() As Boolean Implements Quatero.ProjektRegieauftrag.Basis.IProjektRegieVorgang.IstGaeb
         Get
             Return Me.AuftragDaten.IstGAEB
 
@@ -563,7 +563,7 @@ Partial Public Class clsProjektauftrag
         Me.PropertyChanged("GAEB_Modus_Bieter")
         Me.PropertyChanged("GAEB_Modus_Ausschreibender")
     End Sub
-    Public ReadOnly Property GAEB_Modus_Bieter_Bearbeitung() As Boolean
+    Public ReadOnly Property GAEB_Modus_Bieter_Bearbeitung() As Boolean Implements Quatero.ProjektRegieauftrag.Basis.IProjektRegieVorgang.GAEB_Modus_Bieter_Bearbeitung
         Get
             ' Bidder data may be edited only in status Angebot or MinStatus.
             Return Me.GAEB_Modus_Bieter AndAlso (Me.AuftragStatus = TypAuftragStatus.StatusAngebot OrElse Me.AuftragStatus = TypAuftragStatus.MinStatus)

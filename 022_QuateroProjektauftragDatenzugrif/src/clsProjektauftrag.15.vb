@@ -23,7 +23,7 @@ Imports Quatero.Debitoren.Allgemein
 #End Region
 
 Partial Public Class clsProjektauftrag
-    Inherits clsBaseDatenhandling
+    Inherits Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling
 
 #Region "Members"
 
@@ -386,7 +386,7 @@ Partial Public Class clsProjektauftrag
     ''' True wenn mindestens eine Reschnungsausgangsrechnung zu einem Auftrag GoBD gesperrt ist
     ''' </summary>
 
-    Public ReadOnly Property GoDBGesperrt As Boolean
+    Public ReadOnly Property GoDBGesperrt As Boolean Implements IProjektRegieVorgang.GoDBGesperrt
         Get
             Try
                 If RechnungNr <> "" Then

@@ -12,10 +12,10 @@ Imports Quatero.Projektauftrag.Datenzugriff.tblAuftragTableAdapters
 Imports Quatero.Projektauftrag.Datenzugriff.tblAuftrag_AdrTableAdapters
 
 Partial Public Class clsProjektauftrag
-    Inherits clsBaseDatenhandling
+    Inherits Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling
     Implements IProjektRegieVorgang, Druckengine.Interfaces.IZUGFeRDErzeugung, IZUGFeRD_DateianhangVerarbeitung
 
-    Property Sachbearbeiter() As String
+    Property Sachbearbeiter() As String Implements IProjektRegieVorgang.Sachbearbeiter
         Set(ByVal Value As String)
             ' When clerks are kept per status, the name goes to the document of the current stage;
             ' if that document is not loaded, nothing is stored, yet PropertyChanged is still
@@ -104,7 +104,7 @@ Partial Public Class clsProjektauftrag
             Return AuftragDaten.Sachbearbeiter
         End Get
     End Property
-    Property Verkaeufer As String
+    Property Verkaeufer As String Implements IProjektRegieVorgang.Verkaeufer
         Set(ByVal Value As String)
             AuftragDaten.Verkäufer = Value
             PropertyChanged("Verkaeufer")
@@ -113,7 +113,7 @@ Partial Public Class clsProjektauftrag
             Return AuftragDaten.Verkäufer
         End Get
     End Property
-    Property Bauleiter As String
+    Property Bauleiter As String Implements IProjektRegieVorgang.Bauleiter
         Set(ByVal Value As String)
             AuftragDaten.Bauleiter = Value
             PropertyChanged("Bauleiter")
@@ -151,7 +151,7 @@ Partial Public Class clsProjektauftrag
             End If
         End Get
     End Property
-    Overridable Property KalkulationArt As String
+    Overridable Property KalkulationArt As String Implements IProjektRegieVorgang.KalkulationArt
         Set(ByVal Value As String)
             AuftragDaten.KalkulationArt = Value
             PropertyChanged("KalkulationArt")
@@ -178,7 +178,7 @@ Partial Public Class clsProjektauftrag
         End Set
     End Property
 
-    Property StartOZ() As String
+    Property StartOZ() As String Implements IProjektRegieVorgang.StartOZ
         Set(ByVal Value As String)
             ' Dots are removed and the result trimmed, so " 1.2.10" is stored as "1210".
             AuftragDaten.StartOZ = Replace(Value, ".", "").Trim
@@ -527,7 +527,7 @@ Partial Public Class clsProjektauftrag
             PropertyChanged("Gewerk")
         End Set
     End Property
-    Overridable Property GemeinkostenVorgabe() As Double
+    Overridable Property GemeinkostenVorgabe() As Double Implements IProjektRegieVorgang.GemeinkostenVorgabe
         Get
             Return AuftragDaten.GemeinkostenVorgabe
         End Get
@@ -540,7 +540,7 @@ Partial Public Class clsProjektauftrag
         End Set
     End Property
 
-    Property LohngebundeneKostenVorgabe() As Double
+    Property LohngebundeneKostenVorgabe() As Double Implements IProjektRegieVorgang.LohngebundeneKostenVorgabe
         Get
             Return AuftragDaten.LohngebundeneKostenVorgabe
         End Get
@@ -582,7 +582,7 @@ Partial Public Class clsProjektauftrag
     End Property
 
 
-    Overridable Property MontageDMProMin() As Double
+    Overridable Property MontageDMProMin() As Double Implements IProjektRegieVorgang.MontageDMProMin
         Get
             Return CDbl(AuftragDaten.MontageDMProMin)
         End Get
@@ -653,7 +653,7 @@ Partial Public Class clsProjektauftrag
     End Property
 
 
-    Property LPreisKalkAufschlag() As Double
+    Property LPreisKalkAufschlag() As Double Implements IProjektRegieVorgang.LPreisKalkAufschlag
         Get
             Return AuftragDaten.LPreisKalkAufschlag
         End Get
@@ -693,7 +693,7 @@ Partial Public Class clsProjektauftrag
         End Set
     End Property
 
-    Public Property Kalkulation_DataNorm_Netto() As Double Implements IProjektRegieVorgang.Kalkulation_DataNorm_Netto
+    Public Property Kalkulation_DataNorm_Netto() As Double
         Get
             Return AuftragDaten.Kalkulation_DataNorm_Netto
         End Get
@@ -705,7 +705,7 @@ Partial Public Class clsProjektauftrag
     Function OZMaskeWahlfrei() As Boolean
         Return OZMaske = "WAHLFREI"
     End Function
-    Public Property OZMaske() As String
+    Public Property OZMaske() As String Implements IProjektRegieVorgang.OZMaske
         Get
             Return AuftragDaten.OZMASKE
         End Get
@@ -726,7 +726,7 @@ Partial Public Class clsProjektauftrag
         End Set
     End Property
 
-    Public Function GetAdrLabel(AdrArtNr As Byte) As String Implements IProjektRegieVorgang.GetAdrLabel
+    Public Function GetAdrLabel(AdrArtNr As Byte) As String
         ' Labels are read once per object from the Vorgaben fields matching "ABAdr%Label".
         If blnColAdrLabelInit = False Then
             blnColAdrLabelInit = True
@@ -748,22 +748,22 @@ Partial Public Class clsProjektauftrag
         ' no Vorgabe gives Nothing.
         Return strColAdrLabel(AdrArtNr - 1)
     End Function
-    Public ReadOnly Property Adresse1_Label() As String Implements IProjektRegieVorgang.Adresse1_Label
+    Public ReadOnly Property Adresse1_Label() As String
         Get
             Return GetAdrLabel(1)
         End Get
     End Property
-    Public ReadOnly Property Adresse2_Label() As String Implements IProjektRegieVorgang.Adresse2_Label
+    Public ReadOnly Property Adresse2_Label() As String
         Get
             Return GetAdrLabel(2)
         End Get
     End Property
-    Public ReadOnly Property Adresse3_Label() As String Implements IProjektRegieVorgang.Adresse3_Label
+    Public ReadOnly Property Adresse3_Label() As String
         Get
             Return GetAdrLabel(3)
         End Get
     End Property
-    Public ReadOnly Property Adresse4_Label() As String Implements IProjektRegieVorgang.Adresse4_Label
+    Public ReadOnly Property Adresse4_Label() As String
         Get
             Return GetAdrLabel(4)
         End Get

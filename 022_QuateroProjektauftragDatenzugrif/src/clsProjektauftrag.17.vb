@@ -387,7 +387,7 @@ Partial Public Class clsProjektauftrag
             Return objZuschlagGruppen
         End Get
     End Property
-    Public Function ZuschlagGruppeExist(ByVal ZuschlagGruppe As String, ByRef Ret_Multi As Double, ByRef Ret_DMproMin As Double, ByRef Ret_Gemein As Double, ByRef Ret_LohnGeb As Double, ByRef Ret_AuslösungProStd_Hauswährung As Double) As Boolean
+    Public Function ZuschlagGruppeExist(ByVal ZuschlagGruppe As String, ByRef Ret_Multi As Double, ByRef Ret_DMproMin As Double, ByRef Ret_Gemein As Double, ByRef Ret_LohnGeb As Double, ByRef Ret_AuslösungProStd_Hauswährung As Double) As Boolean Implements Quatero.ProjektRegieauftrag.Basis.IProjektRegieVorgang.ZuschlagGruppeExist
         If objZuschlagGruppen Is Nothing Then
             objZuschlagGruppen = New clsProjektauftragZuschlaggruppeCollection(Me)
         End If

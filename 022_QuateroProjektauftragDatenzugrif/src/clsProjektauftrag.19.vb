@@ -16,7 +16,7 @@ Imports Quatero.Basis.Interfaces
 Imports Quatero.Basis.Datentypen
 
 Partial Public Class clsProjektauftrag
-    Inherits clsBaseDatenhandling
+    Inherits Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling
     Implements IProjektRegieVorgang
     Implements IDisposable
     Implements IZUGFeRDErzeugung
@@ -141,7 +141,7 @@ Partial Public Class clsProjektauftrag
     End Sub
 
 
-    Public ReadOnly Property RechnungNrGesperrt As Boolean Implements IProjektRegieVorgang.RechnungNrGesperrt
+    Public ReadOnly Property RechnungNrGesperrt As Boolean
         Get
             ' If editing is not allowed, the number is always locked. Otherwise it is locked
             ' only when it is set, already exists for a debtor, and that check is not
@@ -216,7 +216,7 @@ Partial Public Class clsProjektauftrag
 #End Region
 
 #Region "MemoMeisterLogik"
-    Public ReadOnly Property MemoMeisterDatenVorhanden As Boolean Implements IProjektRegieVorgang.MemoMeisterDatenVorhanden
+    Public ReadOnly Property MemoMeisterDatenVorhanden As Boolean
         Get
             ' This runs a query on every read, and only while MemoMeister is active and logged
             ' in. Its rows have Typ=0 in MeMe_ProjektInfos.
@@ -232,12 +232,12 @@ Partial Public Class clsProjektauftrag
         End Get
     End Property
 
-    Public ReadOnly Property MemoMeisterAktiv As Boolean Implements IProjektRegieVorgang.MemoMeisterAktiv
+    Public ReadOnly Property MemoMeisterAktiv As Boolean
         Get
             Return Basis.App.Globals.MemoMeisterAktiv AndAlso Basis.App.Globals.MemoMeisterLoggedIn
         End Get
     End Property
-    Public ReadOnly Property MemoMeisterZielverzeichnis As String Implements IProjektRegieVorgang.MemoMeisterZielverzeichnis
+    Public ReadOnly Property MemoMeisterZielverzeichnis As String
         Get
             Return "01 Quatero Dokumente"
         End Get
@@ -247,12 +247,12 @@ Partial Public Class clsProjektauftrag
 #End Region
 
 #Region "CraftnoteLogik"
-    Public ReadOnly Property CraftnoteAktiv As Boolean Implements IProjektRegieVorgang.CraftnoteAktiv
+    Public ReadOnly Property CraftnoteAktiv As Boolean
         Get
             Return Basis.App.Globals.CraftnoteAktiv
         End Get
     End Property
-    Public ReadOnly Property CraftnoteDatenVorhanden As Boolean Implements IProjektRegieVorgang.CraftnoteDatenVorhanden
+    Public ReadOnly Property CraftnoteDatenVorhanden As Boolean
         Get
             ' This runs a query on every read. Craftnote rows share MeMe_ProjektInfos with
             ' MemoMeister and are told apart by Typ=1.
@@ -266,7 +266,7 @@ Partial Public Class clsProjektauftrag
             End If
         End Get
     End Property
-    Public ReadOnly Property CraftnoteZielverzeichnis As String Implements IProjektRegieVorgang.CraftnoteZielverzeichnis
+    Public ReadOnly Property CraftnoteZielverzeichnis As String
         Get
             Return "01 Quatero Dokumente"
         End Get
@@ -274,7 +274,7 @@ Partial Public Class clsProjektauftrag
 
 #End Region
 
-    Public ReadOnly Property DigiProjektMappeDatenVorhanden As Boolean Implements IProjektRegieVorgang.DigiProjektMappeDatenVorhanden
+    Public ReadOnly Property DigiProjektMappeDatenVorhanden As Boolean
         Get
             ' OrElse skips the MemoMeister query when Craftnote data is found.
             Return Me.CraftnoteDatenVorhanden OrElse Me.MemoMeisterDatenVorhanden
@@ -285,14 +285,14 @@ Partial Public Class clsProjektauftrag
     ''' These wizard methods do nothing here. A derived class overrides them to supply the
     ''' behaviour.
     ''' </summary>
-    Public Overridable Sub OpenAngebotWizzard() Implements IProjektRegieVorgang.OpenAngebotWizzard
+    Public Overridable Sub OpenAngebotWizzard()
     End Sub
 
-    Public Overridable Sub OpenLieferscheinWizzard(ByVal FürLieferscheinNr As String) Implements IProjektRegieVorgang.OpenLieferscheinWizzard
+    Public Overridable Sub OpenLieferscheinWizzard(ByVal FürLieferscheinNr As String)
     End Sub
-    Public Overridable Sub OpenABRechnungWizzard(ByVal FürRechNr As String) Implements IProjektRegieVorgang.OpenABRechnungWizzard
+    Public Overridable Sub OpenABRechnungWizzard(ByVal FürRechNr As String)
     End Sub
-    Public Overridable Sub OpenGutschriftWizzard(ByVal FürGutschriftNr As String) Implements IProjektRegieVorgang.OpenGutschriftWizzard
+    Public Overridable Sub OpenGutschriftWizzard(ByVal FürGutschriftNr As String)
     End Sub
 
     Public Overrides Sub NotifyAllPropertiesChanged()
@@ -309,7 +309,7 @@ Partial Public Class clsProjektauftrag
         Next
     End Sub
 
-    Public Sub NotifyGefiltertPropertiesChanged(NameBeginntMit As String) Implements IProjektRegieVorgang.NotifyGefiltertPropertiesChanged
+    Public Sub NotifyGefiltertPropertiesChanged(NameBeginntMit As String)
         Dim ReflectionObject As Type = Me.GetType
         Dim Properties() As Reflection.PropertyInfo = ReflectionObject.GetProperties()
         For Each aProp In Properties
@@ -402,7 +402,7 @@ Public Class clsProjektauftragMinutenpreisCollection
 End Class
 
 Public Class clsProjektauftragMinutenpreis
-    Inherits clsBaseDatenhandling
+    Inherits Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling
 
     Private objRow As Auftrag_MinutenPreiseRow
 

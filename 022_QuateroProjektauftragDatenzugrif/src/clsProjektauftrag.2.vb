@@ -21,7 +21,7 @@ Imports quatero.Druckengine.Interfaces
 Imports Quatero.Basis.IxmeTo
 
 Partial Public Class clsProjektauftrag
-    Inherits clsBaseDatenhandling
+    Inherits Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling
     Implements IProjektRegieVorgang, IZUGFeRDErzeugung, IZUGFeRD_DateianhangVerarbeitung
 
     Public Function GetSkontozieldatum(AuftragStatus As evrovanProjektauftrag.TypAuftragStatus, SonstKey As String) As Date

@@ -21,7 +21,7 @@ Imports quatero.Druckengine.Interfaces
 
 
 Partial Public Class clsProjektauftrag
-    Inherits clsBaseDatenhandling
+    Inherits Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling
     Implements IProjektRegieVorgang, IZUGFeRDErzeugung, IDisposable, IZUGFeRD_DateianhangVerarbeitung
 
     ''' <summary>

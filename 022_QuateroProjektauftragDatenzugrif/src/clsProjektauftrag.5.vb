@@ -8,7 +8,7 @@ Imports Quatero.ProjektRegieauftrag.Basis
 Imports Quatero.Regieauftrag.Datenzugriff
 Imports Quatero.Regieauftrag
 Partial Public Class clsProjektauftrag
-    Inherits clsBaseDatenhandling
+    Inherits Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling
     Implements IProjektRegieVorgang
 
 #Region "Felder"

@@ -18,7 +18,7 @@ Imports Quatero.Basis.Vorgaben
 Imports Quatero.Terminplaner.Allgemein
 
 Partial Public Class clsProjektauftrag
-    Inherits clsBaseDatenhandling
+    Inherits Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling
 
     ''' <summary>
     ''' Returns the rates for one order stage, given by status and SonstKey, from a table cached in

@@ -18,7 +18,7 @@ Imports Quatero.Projektauftrag.Datenzugriff.tblAuftrag_RechnungenTableAdapters
 Imports Quatero.Basis.Registry
 
 Partial Public Class clsProjektauftrag
-	Inherits clsBaseDatenhandling
+	Inherits Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling
 	Implements IProjektRegieVorgang, quatero.Druckengine.Interfaces.IZUGFeRDErzeugung, IZUGFeRD_DateianhangVerarbeitung
 
 #Region "Properties für Grundeigenschaften"
@@ -94,7 +94,7 @@ Partial Public Class clsProjektauftrag
 	''' Each print switch below reads and writes AuftragDaten directly and notifies under a name
 	''' equal to its own property name.
 	''' </summary>
-	Public Overridable Property BestArtikelNrAusgabe() As Integer Implements IProjektRegieVorgang.BestArtikelNrAusgabe
+	Public Overridable Property BestArtikelNrAusgabe() As Integer
 		Get
 			Return AuftragDaten.BestArtikelNrAusgabe
 		End Get
@@ -103,7 +103,7 @@ Partial Public Class clsProjektauftrag
 			PropertyChanged("BestArtikelNrAusgabe")
 		End Set
 	End Property
-	Public Overridable Property ArtikelNrDrucken() As Boolean Implements IProjektRegieVorgang.ArtikelNrDrucken
+	Public Overridable Property ArtikelNrDrucken() As Boolean
 		Get
 			Return AuftragDaten.ArtikelNrDrucken
 		End Get
@@ -112,7 +112,7 @@ Partial Public Class clsProjektauftrag
 			PropertyChanged("ArtikelNrDrucken")
 		End Set
 	End Property
-	Public Overridable Property MengenDrucken() As Boolean Implements IProjektRegieVorgang.MengenDrucken
+	Public Overridable Property MengenDrucken() As Boolean
 		Get
 			Return AuftragDaten.MengenDrucken
 		End Get
@@ -121,7 +121,7 @@ Partial Public Class clsProjektauftrag
 			PropertyChanged("MengenDrucken")
 		End Set
 	End Property
-	Public Overridable Property MengenEinheitDrucken() As Boolean Implements IProjektRegieVorgang.MengenEinheitDrucken
+	Public Overridable Property MengenEinheitDrucken() As Boolean
 		Get
 			Return AuftragDaten.MengenEinheitDrucken
 		End Get
@@ -130,7 +130,7 @@ Partial Public Class clsProjektauftrag
 			PropertyChanged("MengenEinheitDrucken")
 		End Set
 	End Property
-	Public Overridable Property MengeInPaketen() As Boolean Implements IProjektRegieVorgang.MengeInPaketen
+	Public Overridable Property MengeInPaketen() As Boolean
 		Get
 			Return AuftragDaten.MengeInPaketen
 		End Get
@@ -139,7 +139,7 @@ Partial Public Class clsProjektauftrag
 			PropertyChanged("MengeInPaketen")
 		End Set
 	End Property
-	Public Overridable Property BeschreibungsArtikelDruck() As Boolean Implements IProjektRegieVorgang.BeschreibungsArtikelDruck
+	Public Overridable Property BeschreibungsArtikelDruck() As Boolean
 		Get
 			Return AuftragDaten.BeschreibungsArtikelDruck
 		End Get
@@ -148,7 +148,7 @@ Partial Public Class clsProjektauftrag
 			PropertyChanged("BeschreibungsArtikelDruck")
 		End Set
 	End Property
-	Public Overridable Property ProzZuschlägeDruck() As Boolean Implements IProjektRegieVorgang.ProzZuschlägeDruck
+	Public Overridable Property ProzZuschlägeDruck() As Boolean
 		Get
 			Return AuftragDaten.ProzZuschlägeDruck
 		End Get
@@ -157,7 +157,7 @@ Partial Public Class clsProjektauftrag
 			PropertyChanged("ProzZuschlägeDruck")
 		End Set
 	End Property
-	Public Overridable Property ProzAbschlägeDruck() As Boolean Implements IProjektRegieVorgang.ProzAbschlägeDruck
+	Public Overridable Property ProzAbschlägeDruck() As Boolean
 		Get
 			Return AuftragDaten.ProzAbschlägeDruck
 		End Get
@@ -166,7 +166,7 @@ Partial Public Class clsProjektauftrag
 			PropertyChanged("ProzAbschlägeDruck")
 		End Set
 	End Property
-	Public Overridable Property UnterpositionenDrucken() As Boolean Implements IProjektRegieVorgang.UnterpositionenDrucken
+	Public Overridable Property UnterpositionenDrucken() As Boolean
 		Get
 			Return AuftragDaten.UnterpositionenDrucken
 		End Get
@@ -175,7 +175,7 @@ Partial Public Class clsProjektauftrag
 			PropertyChanged("UnterpositionenDrucken")
 		End Set
 	End Property
-	Public Overridable Property RTFAlsANSIDrucken() As Boolean Implements IProjektRegieVorgang.RTFAlsANSIDrucken
+	Public Overridable Property RTFAlsANSIDrucken() As Boolean
 		Get
 			Return AuftragDaten.RTFAlsANSIDrucken
 		End Get
@@ -188,7 +188,7 @@ Partial Public Class clsProjektauftrag
 	''' <summary>
 	''' The count is passed through to AuftragDaten unchecked.
 	''' </summary>
-	Public Overridable Property LeerzeilenAnzahl() As Short Implements IProjektRegieVorgang.LeerzeilenAnzahl
+	Public Overridable Property LeerzeilenAnzahl() As Short
 		Get
 			Return AuftragDaten.LeerzeilenAnzahl
 		End Get
@@ -197,7 +197,7 @@ Partial Public Class clsProjektauftrag
 			PropertyChanged("LeerzeilenAnzahl")
 		End Set
 	End Property
-	Public Overridable Property BilderDrucken() As Boolean Implements IProjektRegieVorgang.BilderDrucken
+	Public Overridable Property BilderDrucken() As Boolean
 		Get
 			Return AuftragDaten.BilderDrucken
 		End Get
@@ -206,7 +206,7 @@ Partial Public Class clsProjektauftrag
 			PropertyChanged("BilderDrucken")
 		End Set
 	End Property
-	Public Overridable Property NACHTRKZUnterdrücken() As Boolean Implements IProjektRegieVorgang.NACHTRKZUnterdrücken
+	Public Overridable Property NACHTRKZUnterdrücken() As Boolean
 		Get
 			Return AuftragDaten.NACHTRKZUnterdrücken
 		End Get
@@ -215,7 +215,7 @@ Partial Public Class clsProjektauftrag
 			PropertyChanged("NACHTRKZUnterdrücken")
 		End Set
 	End Property
-	Public Overridable Property HierarchieSummenSplitten() As Boolean Implements IProjektRegieVorgang.HierarchieSummenSplitten
+	Public Overridable Property HierarchieSummenSplitten() As Boolean
 		Get
 			Return AuftragDaten.HierarchieSummenSplitten
 		End Get
@@ -230,7 +230,7 @@ Partial Public Class clsProjektauftrag
 	''' setter does nothing, not even notify. True saves "1" and False deletes the record, so a
 	''' missing record reads as False.
 	''' </summary>
-	Public Property EingabeRechabschlussUnterdruecken() As Boolean Implements IProjektRegieVorgang.EingabeRechabschlussUnterdruecken
+	Public Property EingabeRechabschlussUnterdruecken() As Boolean
 		Get
 			' laden der Sonstigen Daten
 			' Vorsichtsmassnahme: diese Option macht nur bei bestimmten Dokumenttypen Sinn
@@ -258,7 +258,7 @@ Partial Public Class clsProjektauftrag
 			PropertyChanged("EingabeRechabschlussUnterdruecken")
 		End Set
 	End Property
-	Public Overridable Property KundAdrDrucken() As Boolean Implements IProjektRegieVorgang.KundAdrDrucken
+	Public Overridable Property KundAdrDrucken() As Boolean
 		Get
 			Return AuftragDaten.KundAdrDrucken
 		End Get
@@ -267,7 +267,7 @@ Partial Public Class clsProjektauftrag
 			PropertyChanged("KundAdrDrucken")
 		End Set
 	End Property
-	Public Overridable Property PauschalPreisKZ9() As Boolean Implements IProjektRegieVorgang.PauschalPreisKZ9
+	Public Overridable Property PauschalPreisKZ9() As Boolean
 		Get
 			Return AuftragDaten.PauschalPreisKZ9
 		End Get
@@ -276,7 +276,7 @@ Partial Public Class clsProjektauftrag
 			PropertyChanged("PauschalPreisKZ9")
 		End Set
 	End Property
-	Public Overridable Property LieferscheinMitPreis() As Boolean Implements IProjektRegieVorgang.LieferscheinMitPreis
+	Public Overridable Property LieferscheinMitPreis() As Boolean
 		Get
 			Return AuftragDaten.LieferscheinMitPreis
 		End Get
@@ -285,7 +285,7 @@ Partial Public Class clsProjektauftrag
 			PropertyChanged("LieferscheinMitPreis")
 		End Set
 	End Property
-	Public Overridable Property [LeerzeilenInPaketen]() As Boolean Implements IProjektRegieVorgang.LeerzeilenInPaketen
+	Public Overridable Property [LeerzeilenInPaketen]() As Boolean
 		Get
 			Return AuftragDaten.LeerzeilenInPaketen
 		End Get
@@ -294,7 +294,7 @@ Partial Public Class clsProjektauftrag
 			PropertyChanged("LeerzeilenInPaketen")
 		End Set
 	End Property
-	Public Overridable Property [NeuPositionieren]() As Boolean Implements IProjektRegieVorgang.NeuPositionieren
+	Public Overridable Property [NeuPositionieren]() As Boolean
 		Get
 			Return AuftragDaten.NeuPositionieren
 		End Get
@@ -303,7 +303,7 @@ Partial Public Class clsProjektauftrag
 			PropertyChanged("NeuPositionieren")
 		End Set
 	End Property
-	Public Overridable Property [ME_inNeueZeile]() As Boolean Implements IProjektRegieVorgang.ME_inNeueZeile
+	Public Overridable Property [ME_inNeueZeile]() As Boolean
 		Get
 			Return AuftragDaten.ME_inNeueZeile
 		End Get
@@ -312,7 +312,7 @@ Partial Public Class clsProjektauftrag
 			PropertyChanged("ME_inNeueZeile")
 		End Set
 	End Property
-	Public Overridable Property [PaketDruckdarstellung]() As Integer Implements IProjektRegieVorgang.PaketDruckdarstellung
+	Public Overridable Property [PaketDruckdarstellung]() As Integer
 		Get
 			Return AuftragDaten.PaketDruckdarstellung
 		End Get
@@ -321,7 +321,7 @@ Partial Public Class clsProjektauftrag
 			PropertyChanged("PaketDruckdarstellung")
 		End Set
 	End Property
-	Public Property EingabeMaterialLohnGetrennt() As Integer Implements IProjektRegieVorgang.EingabeMaterialLohnGetrennt
+	Public Property EingabeMaterialLohnGetrennt() As Integer
 		Get
 			' MaterialLohnGetrennt packs two settings. Bits &H1C (4, 8 and 16) are the output
 			' variant and all other bits are the input variant. For a stored 29 (&H1D) this getter

@@ -13,7 +13,7 @@ Imports Quatero.Basis.Interfaces
 Imports quatero.Druckengine.Interfaces
 
 Partial Public Class clsProjektauftrag
-    Inherits clsBaseDatenhandling
+    Inherits Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling
     Implements IProjektRegieVorgang, IZUGFeRDErzeugung
     Implements IZUGFeRD_DateianhangVerarbeitung
 
@@ -21,7 +21,7 @@ Partial Public Class clsProjektauftrag
 
     'Zwei Punkte Property anzeigen..
 
-    Public Property AktSuchHKZ As String
+    Public Property AktSuchHKZ As String Implements IProjektRegieVorgang.AktSuchHKZ
         Get
             Return strAktSuchHKZ
         End Get

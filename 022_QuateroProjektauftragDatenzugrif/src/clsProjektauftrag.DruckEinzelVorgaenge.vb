@@ -7,7 +7,7 @@ Imports Quatero.Basis.Datentypen
 Imports Quatero.ProjektRegieauftrag.Basis
 
 Partial Public Class clsProjektauftrag
-    Inherits clsBaseDatenhandling
+    Inherits Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling
 
 #Region "Druckausgabe einzlne Vorgänge"
 

@@ -23,7 +23,7 @@ Imports Quatero.Basis.Interfaces
 Imports quatero.Druckengine.Interfaces
 
 Partial Public Class clsProjektauftrag
-    Inherits clsBaseDatenhandling
+    Inherits Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling
     Implements IProjektRegieVorgang
     Implements IDisposable
     Implements IZUGFeRDErzeugung
@@ -36,7 +36,7 @@ Partial Public Class clsProjektauftrag
     Private objListeKommissionsVorschlaege As clsZeilentypCollection
     Private objKommissionRow As tblAuftrag_SonstDaten.Auftrag_SonstDatenRow
 
-    Private objInterneBestellnummern As clsInterneBestellnummern
+    Private objInterneBestellnummern As Quatero.ProjektRegieauftrag.Basis.clsInterneBestellnummern
     Private objDTRundung As tblAuftrag_RundungsTabelle.Auftrag_RundungsTabelleDataTable
 
     Private Const cXRechnung_LeitwegID_OK As String = "XRechnung_LeitwegID_OK"
@@ -228,7 +228,7 @@ Partial Public Class clsProjektauftrag
     ' Kalkulationsmodul
     '
 
-    Public Function GetMWSTSatz(MWSTArt As Integer) As Double
+    Public Function GetMWSTSatz(MWSTArt As Integer) As Double Implements IProjektRegieVorgang.GetMWSTSatz
         ' UST is held as a percentage: 19 gives 0.19.
         Return Me.UST / 100.0
     End Function
@@ -366,7 +366,7 @@ Partial Public Class clsProjektauftrag
         End Set
     End Property
 
-    Public Property UseArbeitswerte As Boolean
+    Public Property UseArbeitswerte As Boolean Implements IProjektRegieVorgang.UseArbeitswerte
         Get
             If intUseArbeitswerte = -1 Then
                 Dim strCheck As String = ""
@@ -391,7 +391,7 @@ Partial Public Class clsProjektauftrag
         End Set
     End Property
 
-    Public Property MinutenProArbeitswert As Double
+    Public Property MinutenProArbeitswert As Double Implements IProjektRegieVorgang.MinutenProArbeitswert
         Get
             ' -99 marks "not yet loaded". A stored value of exactly -99 cannot be told apart from
             ' that and is read again on every access.
@@ -412,7 +412,7 @@ Partial Public Class clsProjektauftrag
         End Set
     End Property
 
-    Public Property PreisProArbeitswert As Double
+    Public Property PreisProArbeitswert As Double Implements IProjektRegieVorgang.PreisProArbeitswert
         Get
             If dblPreisProArbeitswert = -99 Then
                 Dim strCheck As String = ""
@@ -508,7 +508,7 @@ Partial Public Class clsProjektauftrag
 
 #Region "Interne Bestellnummern"
 
-    Public Function GetInterneBestellnummern() As clsInterneBestellnummern
+    Public Function GetInterneBestellnummern() As Quatero.ProjektRegieauftrag.Basis.clsInterneBestellnummern
         ' Created on first request and then shared by all callers of this instance.
         If objInterneBestellnummern Is Nothing Then
             objInterneBestellnummern = New clsInterneBestellnummern

@@ -26,7 +26,7 @@ Partial Public Class clsProjektauftrag
     ''' Loaded on first access for the current AuftragNr and then cached, so a later change of
     ''' AuftragNr does not reload the notes.
     ''' </summary>
-    Public ReadOnly Property TableBemerkungen() As tblAuftrag_Bemerkung.Auftrag_BemerkungDataTable Implements ProjektRegieauftrag.Basis.IProjektRegieVorgang.Notizen
+    Public ReadOnly Property TableBemerkungen() As tblAuftrag_Bemerkung.Auftrag_BemerkungDataTable
         Get
             If objDTBemerkungen Is Nothing Then
                 Using obig As New tblAuftrag_BemerkungTableAdapters.Auftrag_BemerkungTableAdapter
@@ -37,7 +37,7 @@ Partial Public Class clsProjektauftrag
         End Get
     End Property
 
-    Public Sub SaveChangesBemerkungen() Implements ProjektRegieauftrag.Basis.IProjektRegieVorgang.SaveChangesBemerkungen
+    Public Sub SaveChangesBemerkungen()
         ' If the notes were never read, there can be no pending changes, so nothing is written.
         If objDTBemerkungen IsNot Nothing Then
             Using obit As New tblAuftrag_BemerkungTableAdapters.Auftrag_BemerkungTableAdapter
@@ -67,7 +67,7 @@ Partial Public Class clsProjektauftrag
 
     Public Property HeatinglabelDataTable As Projektauftrag.Datenzugriff.tblAuftrag_Heatinglabel.Auftrag_HeatinglabelDataTable
 
-    Public Property Heatinglabel() As clsAuftrag_HeatinglabelEntity Implements ProjektRegieauftrag.Basis.IProjektRegieVorgang.Heatinglabel
+    Public Property Heatinglabel() As clsAuftrag_HeatinglabelEntity
 
         Get
             ' Only the first stored row is used. If none exists, the entity starts without a Row
@@ -92,7 +92,7 @@ Partial Public Class clsProjektauftrag
     ''' DatenGewählt decides the outcome: set means insert or update, cleared means delete any
     ''' stored row. The getter must have run first, because the insert adds to the table it loaded.
     ''' </summary>
-    Public Sub SaveChangesHeatinglabel() Implements ProjektRegieauftrag.Basis.IProjektRegieVorgang.SaveChangesHeatinglabel
+    Public Sub SaveChangesHeatinglabel()
         If objHeatinglabel IsNot Nothing Then
             Dim daHeatinglabel As New tblAuftrag_HeatinglabelTableAdapters.Auftrag_HeatinglabelTableAdapter
             If objHeatinglabel.DatenGewählt Then
@@ -201,8 +201,7 @@ Partial Public Class clsProjektauftrag
     End Property
 
     Public Overridable ReadOnly Property DELNotierungenVorgaben() As _
-                                           ProjektRegieauftrag.Basis.clsVorgabeDELNotierungenCollection _
-                                           Implements ProjektRegieauftrag.Basis.IProjektRegieVorgang.DELNotierungenVorgaben
+                                           ProjektRegieauftrag.Basis.clsVorgabeDELNotierungenCollection
         Get
             If objDELNotierungenVorgaben Is Nothing Then
                 objDELNotierungenVorgaben = New ProjektRegieauftrag.Basis.clsVorgabeDELNotierungenCollection
@@ -232,8 +231,7 @@ Partial Public Class clsProjektauftrag
         End If
     End Sub
 
-    Public Overridable Sub RaiseEvent_SonstKeyChanged(AuftragStatus As evrovanProjektauftrag.TypAuftragStatus, AlterSonstKey As String, NeuerSonstKey As String) _
-        Implements ProjektRegieauftrag.Basis.IProjektRegieVorgang.RaiseEvent_SonstKeyChanged
+    Public Overridable Sub RaiseEvent_SonstKeyChanged(AuftragStatus As evrovanProjektauftrag.TypAuftragStatus, AlterSonstKey As String, NeuerSonstKey As String)
         Try
             ' The flag is set and permissions are refreshed before the event is raised, so
             ' handlers already see the updated state.

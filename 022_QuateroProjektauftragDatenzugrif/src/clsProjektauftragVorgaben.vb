@@ -491,7 +491,7 @@ Public Class clsProjektauftragVorgaben
         Return strErläuterung
     End Function
 
-    Public Property AuchBeiGAEBBieter_ZeilenTypZuweisen(ByVal AktZeilenTyp As AuftragPositionsarten) As Boolean
+    Public Property AuchBeiGAEBBieter_ZeilenTypZuweisen(ByVal AktZeilenTyp As Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten) As Boolean
         Get
             ' Wert is an integer used as a condition, so any nonzero stored value turns the
             ' option on. Even then, only apaStandard, apaGAEBVoGesamtBetrag and

@@ -98,7 +98,7 @@ End Class
 ''' written.
 ''' </summary>
 Public Class clsProjektauftragZuschlaggruppe
-    Inherits ProjektRegieauftrag.Basis.clsZuschlagGruppe
+    Inherits ProjektRegieauftrag.Basis.clsBaseZuschlaggruppe
 
     Property AuftragNr As String
         Get

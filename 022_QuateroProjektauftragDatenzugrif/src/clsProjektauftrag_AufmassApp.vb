@@ -11,7 +11,7 @@ Imports Quatero.Basis.Datenbank
 Imports Quatero.Basis.Datentypen
 
 Partial Public Class clsProjektauftrag
-    Inherits clsBaseDatenhandling
+    Inherits Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling
     Implements IProjektRegieVorgang, quatero.Druckengine.Interfaces.IZUGFeRDErzeugung, IDisposable, Quatero.Basis.Interfaces.IZUGFeRD_DateianhangVerarbeitung
 
     Public Function GetTemporäreABRechnungNr() As String

@@ -1075,12 +1075,12 @@ Public Class clsUnterposition
         If pc Is Nothing = False Then pc.CalcUPos2Position(EPVonUPosÜbernehmen, LohnMinVonUPosÜbernehmen)
     End Sub
 
-    Public Overrides Function PositionKalkulieren() As clsKalkulationDetails
+    Public Overrides Function PositionKalkulieren() As ProjektRegieauftrag.Basis.clsKalkulationDetails
         ' Sub-items have no own calculation, so callers get Nothing.
         Return Nothing
     End Function
 
-    Public Overrides Function PaketKalkulieren(MittelwerteBerechnen As Boolean, DruckwerteKalkulieren As Boolean) As clsKalkulationDetails
+    Public Overrides Function PaketKalkulieren(MittelwerteBerechnen As Boolean, DruckwerteKalkulieren As Boolean) As ProjektRegieauftrag.Basis.clsKalkulationDetails
         Return Nothing
     End Function
 

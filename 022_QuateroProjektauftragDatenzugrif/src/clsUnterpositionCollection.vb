@@ -783,7 +783,7 @@ Public Class clsUnterpositionCollection
     ''' <summary>
     ''' Copies with the default options, then renumbers so the numbers match the list order.
     ''' </summary>
-    Public Overloads Sub CopyPositionen(ByVal PosToCopyCol As Collection, ByVal EinfügenVor As clsBaseProjektRegiePosition)
+    Public Overloads Sub CopyPositionen(ByVal PosToCopyCol As Collection, ByVal EinfügenVor As clsBaseProjektRegiePosition) Implements IProjektRegiePositionCollection.CopyPositionen
 
         Me.CopyPositionen(PosToCopyCol, EinfügenVor, _
             CType((ProjektRegieGlobals.TypPositionKopieroptionen.Artikelbezeichnungübernehmen + _
@@ -894,7 +894,7 @@ Public Class clsUnterpositionCollection
     ''' Labour settings come from the parent collection. Without one the getter gives False or
     ''' 0, and the setters ignore the value.
     ''' </summary>
-    Public Overrides Property UseArbeitswerte() As Boolean
+    Public Overrides Property UseArbeitswerte() As Boolean Implements IProjektRegiePositionCollection.UseArbeitswerte
         Get
             If ParentPos IsNot Nothing AndAlso ParentPos.ParentPositionCollection IsNot Nothing Then
                 Return ParentPos.ParentPositionCollection.UseArbeitswerte
@@ -906,7 +906,7 @@ Public Class clsUnterpositionCollection
         End Set
     End Property
 
-    Public Overrides Property MinutenProArbeitswert() As Double
+    Public Overrides Property MinutenProArbeitswert() As Double Implements IProjektRegiePositionCollection.MinutenProArbeitswert
         Get
             If ParentPos IsNot Nothing AndAlso ParentPos.ParentPositionCollection IsNot Nothing Then
                 Return ParentPos.ParentPositionCollection.MinutenProArbeitswert
@@ -918,7 +918,7 @@ Public Class clsUnterpositionCollection
         End Set
     End Property
 
-    Public Overrides Property PreisProArbeitswert() As Double
+    Public Overrides Property PreisProArbeitswert() As Double Implements IProjektRegiePositionCollection.PreisProArbeitswert
         Get
             If ParentPos IsNot Nothing AndAlso ParentPos.ParentPositionCollection IsNot Nothing Then
                 Return ParentPos.ParentPositionCollection.PreisProArbeitswert

@@ -678,7 +678,7 @@ End Class
 ''' Loads the per-program name/value parameters from TmpProgParameter when ProgID is set.
 ''' </summary>
 Public Class clsProgParameterÜbergabe
-    Inherits clsBaseSQLAssembly
+    Inherits Quatero.ProjektRegieauftrag.Basis.clsBaseSQLAssembly
 
     Private objCol As Collection
     Public ReadOnly Property TausenderTrennzeichen() As String

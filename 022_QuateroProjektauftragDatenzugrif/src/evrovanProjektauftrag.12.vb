@@ -182,30 +182,6 @@ Partial Public Class evrovanProjektauftrag
 
     End Class
 
-    Public Enum HierarchieStufen
-        HStufe1 = 1
-        HStufe2 = 2
-        HStufe3 = 3
-        HStufe4 = 4
-        HStufe5 = 5
-        HStufe6 = 6
-        HStufe7 = 7
-        HStufe8 = 8
-        HStufeMax = 5
-    End Enum
-
-    Public Enum TypGAEBZusatzTextArt
-        Zusatztext = 1
-        RIB_Vorspann = 2
-        RIB_Nachspann = 8
-    End Enum
-
-    Public Enum TypTextArten
-        Vortext = 1
-        Schlusstext = 2
-        Zahltext = 3
-    End Enum
-
     Public Enum TypVorSchlussZahltext
         VorText = 1
         Schlußtext = 2
@@ -245,49 +221,6 @@ Partial Public Class evrovanProjektauftrag
     End Enum
 
 
-    Public Enum TypAuftragStatus
-        StatusNichtFestgelegt = 0
-        MinStatus = StatusBlankett
-        StatusBlankett = 10
-        StatusAngebot = 20
-        StatusMaterialBedarf = 30
-        StatusAuftragBestätigung = 40 'früher BZorder
-        StatusLieferschein = 50
-        StatusAbschlagRechnung = 60
-        StatusSchlußRechnung = 70
-        StatusGutschrift = 80  'sind auch Sofortrechnung und StornoRechnung mit enthalten
-        MaxStatus = StatusGutschrift
-
-        ''' <summary>
-        ''' Regie values 0 to 8 overlap StatusNichtFestgelegt (0) and lie below the order statuses
-        ''' 10 to 80. Range checks must use the Min/Max pair that matches the order kind.
-        ''' </summary>
-        MinRegieStatus = RegieAngebot
-        RegieAngebot = 0 '    gültige Werte 0 -  8
-        RegieRechnung = 1
-        RegieLieferschein = 2
-        RegieSammelrechnung = 3
-        RegieGutschrift = 4
-        RegieArbeitsauftrag = 5
-        RegieWartungsauftrag = 6
-        RegieWartungsrechnung = 7
-        RegieAuftrag = 8
-        MaxRegieStatus = RegieAuftrag
-    End Enum
-
-    Public Enum TypMWSTArt
-        RechnungMitMehrwertsteuer = 0
-        RechnungInclMehrwertsteuer = 2
-        RechnungOhneMehrwertsteuer = 3
-        RechnungParagraph13 = 4
-    End Enum
-
-    Public Enum TypMengenHerkunft
-        MengeAusMengenSpalte = 1
-        MengeAusLieferschein = 2
-        MengeAusAufmaß = 3
-    End Enum
-
     Public Enum TypProjektAdrKopieroption
         NichtKopieren = 1
         KopierenÜberschreiben = 2
@@ -295,36 +228,6 @@ Partial Public Class evrovanProjektauftrag
         KopierenInAuftragAdr = 4
         Entfernen = 5
 
-    End Enum
-
-    Public Enum TypDebitorenAbgleichArt
-        AbgleichenOhneFrage = 1
-        NichtAbgleichen = 2
-        ''' <summary>
-        ''' 0 is AbgleichenMitFrage, so an unset value asks before matching.
-        ''' </summary>
-        AbgleichenMitFrage = 0
-
-    End Enum
-
-    ''' <summary>
-    ''' Bit values that combine with Or; each letter in clsPositionsKennungen.New maps to one of
-    ''' them.
-    ''' </summary>
-    Public Enum TypEvrovanPositionKennung
-        Normal = 0
-        PaketEnde = 1
-        PaketOhneEinzelartikel = 2
-        PaketAnfang = 4
-        Eventual = 8
-        Alternativ = 16
-        Pauschal = 32
-        LangtextAusgeben = 64
-        Ignorieren = 128
-        PaketMitDetails = 256
-        Fixpreis = 512
-        OhneVerrechnung = 1024
-        UnterpositionenImmerAusgeben = 2048
     End Enum
 
     ''' <summary>

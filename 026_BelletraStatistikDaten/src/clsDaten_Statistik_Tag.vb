@@ -191,7 +191,7 @@ Public Class Storeds
         Dim Warten As EvrovanWarteFenster = New EvrovanWarteFenster
         ' The waiting window is started asynchronously because ExecuteNonQuery below blocks this
         ' thread until the rebuild finishes.
-        Warten.StartAsync(EvrovanWarteFensterAnimationen.Laufschrift, "Umsätze werden ermittelt ...")
+        Warten.StartAsync(EvrovanWarteFensterAnimationen.Fortlaufend, "Umsätze werden ermittelt ...")
         Dim SQLCommand As SqlCommand
         SQLCommand = New SqlCommand
         ' 2400 * 90 = 216000 seconds, which is 60 hours, to allow a rebuild of the whole history.

@@ -14,7 +14,7 @@ Public Class Daten
     ''' </summary>
     Property Filter_VerkehrsNr As String
         Get
-            If IsStringLeer(m_Filter_VerkehrsNr) Then
+            If UtilString.IsStringLeer(m_Filter_VerkehrsNr) Then
                 Return "*"
             Else
                 Return m_Filter_VerkehrsNr
@@ -32,7 +32,7 @@ Public Class Daten
     Public Shared Function GetProgId() As String
         Dim Vglo As New Quatero.Basis.Globals
         Dim strProgId As String = Vglo.ProgID
-        If IsStringLeer(strProgId) Then
+        If UtilString.IsStringLeer(strProgId) Then
             MsgBox("ProgID ist leer")
         End If
         Return strProgId
@@ -198,7 +198,7 @@ Public Class Daten
         Dim Dat As DataTable
         Dim s As String
         Try
-            s = "SELECT MAX(StatusNr) as StatusNr, Max(Artikel_ELS_Status.ELSID) AS ELSID FROM ArtIkel_ELS_Status Inner Join Artikel_ELS_KOPF ON(Artikel_ELS_Kopf.ELSID = ArtIkel_ELS_Status.ELSID) WHERE ArtIkel_ELS_Kopf.AbholDatum>='" & DateToSQLFormat(VonDatum) & "' AND ArtIkel_ELS_Kopf.AbholDatum<='" & DateToSQLFormat(BisDatum) & "'AND Artikel_ELS_Kopf.verarbeitet=0 GROUP BY Artikel_ELS_Status.ELSID"
+            s = "SELECT MAX(StatusNr) as StatusNr, Max(Artikel_ELS_Status.ELSID) AS ELSID FROM ArtIkel_ELS_Status Inner Join Artikel_ELS_KOPF ON(Artikel_ELS_Kopf.ELSID = ArtIkel_ELS_Status.ELSID) WHERE ArtIkel_ELS_Kopf.AbholDatum>='" & UtilDate.DateToSQLFormat(VonDatum) & "' AND ArtIkel_ELS_Kopf.AbholDatum<='" & UtilDate.DateToSQLFormat(BisDatum) & "'AND Artikel_ELS_Kopf.verarbeitet=0 GROUP BY Artikel_ELS_Status.ELSID"
             Dat = SqlConnector.GetData(s, False)
             If Not Dat Is Nothing Then
                 If Dat.Rows.Count > 0 Then
@@ -221,7 +221,7 @@ Public Class Daten
     ''' </summary>
     Private Sub StatusSchreiben(ByVal Status As enumPositionStatus, ByVal AnzBestellungen As Integer, ByVal ELSID As Integer, ByVal LfdNummer As Integer)
         Try
-            Dim bNichtVorhanden = NumLeer(SqlConnector.DLookUp("ELSID", "Artikel_ELS_Status", "ELSID=" & ELSID & " AND LfdNummer=" & LfdNummer))
+            Dim bNichtVorhanden = UtilInt.NumLeer(SqlConnector.DLookUp("ELSID", "Artikel_ELS_Status", "ELSID=" & ELSID & " AND LfdNummer=" & LfdNummer))
             If Not bNichtVorhanden Then
                 Dim updt As New SqlShortUpdate("Artikel_ELS_Status", "ELSID=" & ELSID & " AND LfdNummer=" & LfdNummer)
                 updt.AddFeldWithValue("Status", Status.ToString)
@@ -248,7 +248,7 @@ Public Class Daten
     ''' </summary>
     Private Sub ArtikelELSDeitailSchreiben(ByVal ELSID As Integer, ByVal LfdNummer As Integer, ByVal BestVorgangNR As Integer, ByVal BestLfdNr As Integer)
         Try
-            If NumLeer(ELSID) OrElse NumLeer(LfdNummer) Then Exit Sub
+            If UtilInt.NumLeer(ELSID) OrElse UtilInt.NumLeer(LfdNummer) Then Exit Sub
             Dim updt As New SqlShortUpdate("Artikel_ELS_Detail", "ELSID=" & ELSID & " AND LfdNummer=" & LfdNummer)
             updt.AddFeldWithValue("BestVorgangNr", BestVorgangNR)
             updt.AddFeldWithValue("BestLfdNr", BestLfdNr)
@@ -269,7 +269,7 @@ Public Class Daten
         Dim Dat As DataTable
         Dim s As String
         Dim AnzBestellungen As Integer
-        s = "SELECT Artikel_ELS_Detail.ELSID, Artikel_ELS_Detail.LfdNummer, Artikel_ELS_Kopf.AbholDatum, Artikel_ELS_Detail.EAN,Artikel_ELS_Detail.Menge, Artikel_ELS_Detail.VerkehrsNr_Absender, Artikel_ELS_Detail.ArtikelIdent,Artikel_ELS_Detail.BestVorgangNR,Artikel_ELS_Detail.BestLfdNr,Artikel_ELS_Detail.ReferenzNummer FROM Artikel_ELS_Kopf Inner Join Artikel_ELS_Detail ON(Artikel_ELS_Kopf.ELSID = Artikel_ELS_Detail.ELSID) WHERE AbholDatum>='" & DateToSQLFormat(VonDatum) & "' AND AbholDatum<='" & DateToSQLFormat(BisDatum) & "' AND Artikel_ELS_Detail.verarbeitet=0"
+        s = "SELECT Artikel_ELS_Detail.ELSID, Artikel_ELS_Detail.LfdNummer, Artikel_ELS_Kopf.AbholDatum, Artikel_ELS_Detail.EAN,Artikel_ELS_Detail.Menge, Artikel_ELS_Detail.VerkehrsNr_Absender, Artikel_ELS_Detail.ArtikelIdent,Artikel_ELS_Detail.BestVorgangNR,Artikel_ELS_Detail.BestLfdNr,Artikel_ELS_Detail.ReferenzNummer FROM Artikel_ELS_Kopf Inner Join Artikel_ELS_Detail ON(Artikel_ELS_Kopf.ELSID = Artikel_ELS_Detail.ELSID) WHERE AbholDatum>='" & UtilDate.DateToSQLFormat(VonDatum) & "' AND AbholDatum<='" & UtilDate.DateToSQLFormat(BisDatum) & "' AND Artikel_ELS_Detail.verarbeitet=0"
         Dat = SqlConnector.GetData(s, False)
 
         Dim ArtikelInBestellung As Boolean = False

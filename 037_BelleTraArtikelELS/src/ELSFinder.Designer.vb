@@ -132,7 +132,7 @@ Partial Class ELSFinder
         Me.spcMain.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.spcMain.EvrovanSCPanel2MinSize = 25
         Me.spcMain.EvrovanSCSplitterRegistryKey = "ELSFinderMainSplitter"
-        Me.spcMain.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.BenutzerBezogen
+        Me.spcMain.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.spcMain.EvrovanSplitterLineEnabled = True
         '
         'spcClient
@@ -160,7 +160,7 @@ Partial Class ELSFinder
         Me.spcClient.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.spcClient.EvrovanSCPanel2MinSize = 25
         Me.spcClient.EvrovanSCSplitterRegistryKey = "ElsFinderClientSplitter"
-        Me.spcClient.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.BenutzerBezogen
+        Me.spcClient.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.spcClient.EvrovanSplitterLineEnabled = True
         '
         'chkAlleLieferanten

@@ -307,7 +307,7 @@ Public Class ELSFinder
             Dim sql As String = ""
             sql = "SELECT SUM(Menge*Einzelpreis) as Summe FROM Artikel_ELS_Detail WHERE verarbeiten = 1"
             If alleMarkierten = False Then
-                sql = sql & "AND ELSID = " & m_ElsID
+                sql = sql & " AND ELSID = " & m_ElsID
             End If
 
             Dim rs As SqlConnectResult
@@ -440,7 +440,7 @@ Public Class ELSFinder
     Private Sub UpdateZeitraum()
 
         Dim result As Quatero.Basis.Forms.EvrovanMsgBoxResult
-        result = EvrovanMsgBox.Show("Bestellvorgänge werden gesucht", EvrovanMsgBoxStyle.YesNoUserButtons, "Bestellvorgänge zuweisen", "nicht zuweisen", "Bestellvorgäng suchen")
+        result = EvrovanMsgBox.Show("Bestellvorgänge werden gesucht", EvrovanMsgBoxStyle.ButtonYesNoCustum, "Bestellvorgänge zuweisen", "nicht zuweisen", "Bestellvorgäng suchen")
         If result = EvrovanMsgBoxResult.EvrovanYes Then
             StatusAnzeigen("Vorhandene Bestellvorgänge werden gesucht und zugeordnet - Bitte warten", True)
 
@@ -1082,7 +1082,7 @@ Public Class ELSFinder
             setSummeZuVerarbeitendePositionen(tsb_ZusammenfassungAusblenden.Visible)
 
         Else
-            clsPushNotification.showPushInfo("Menge kann nur bei gelieferten Positionen geändert werden. Meldesätze können nicht bearbeitet werden.", 10)
+            clsPushNotification.showPushInfo("Menge kann nur bei gelieferten Positionen geändert werden. Meldesätze können nicht bearbeitet werden.", Me, 10)
             grdPositionen.Rows(e.RowIndex).Cells("Menge").Value = 0
 
         End If

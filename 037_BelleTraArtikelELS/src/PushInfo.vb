@@ -118,6 +118,15 @@ Public Class PushInfo
 
     End Sub
 
+    ''' <summary>
+    ''' The button shows only with a download: it opens the download address and closes the notice.
+    ''' </summary>
+    Private Sub cmd_DoAction_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmd_DoAction.Click
+        If m_WithDownload AndAlso m_DownloadURL IsNot Nothing Then Process.Start(m_DownloadURL.AbsoluteUri)
+        timer_Close.Stop()
+        CloseMe(True)
+    End Sub
+
     Private Sub cmd_DoAction_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmd_DoAction.MouseEnter, lbl_Info.MouseEnter, MyBase.MouseEnter
         ' Hovering over the form, label or button stops the countdown.
         timer_Close.Stop()

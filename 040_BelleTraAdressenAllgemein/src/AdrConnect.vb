@@ -547,7 +547,7 @@ Public Class AdrConnect
         Dim dt, dt2 As DataTable
         Dim result As KundeRabatt_Result = Nothing
         If FürKundeNr > 0 And RabattFürAnzahlArtikel > 0 Then
-            dt = Quatero.Basis.Datenbank.SQLConnect.GetData("SELECT Rabatt, StaffelRabatt_Aktiv" &
+            dt = SqlConnector.GetData("SELECT Rabatt, StaffelRabatt_Aktiv" &
                                                                   " FROM Adressen" &
                                                                   " WHERE Gruppe=" & AdrGruppe.Kunde & " AND Nummer=" & FürKundeNr, False)
             If dt.Rows.Count > 0 Then

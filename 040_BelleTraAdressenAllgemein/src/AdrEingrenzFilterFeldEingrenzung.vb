@@ -91,7 +91,7 @@ Public Class AdrEingrenzFilterFeldEingrenzung
         End If
 
         '--- Nummernfelder ausnehmen
-        If m_FilterVergleich = AdrEingrenzFilterVergleichOption.Nix AndAlso Not Basis.Datentypen.UtilArray.IsElementInArray(NumericFelder, m_FilterFeldName) AndAlso Not Basis.Datentypen.UtilArray.IsElementInArray(DateFelder, m_FilterFeldName) AndAlso FieldNameInclUserDef <> "UserDef11" AndAlso FieldNameInclUserDef <> "UserDef12" Then
+        If m_FilterVergleich = AdrEingrenzFilterVergleichOption.Nix AndAlso Not Quatero.Basis.Datentypen.UtilArray.IsElementInArray(NumericFelder, m_FilterFeldName) AndAlso Not Quatero.Basis.Datentypen.UtilArray.IsElementInArray(DateFelder, m_FilterFeldName) AndAlso FieldNameInclUserDef <> "UserDef11" AndAlso FieldNameInclUserDef <> "UserDef12" Then
             ' Only comparison Nix on a text field wraps the value, so "Meier" becomes "%Meier%".
             ' Gleich keeps the value as typed.
             Return "%" & m_FilterVergleichMit & "%"
@@ -119,7 +119,7 @@ Public Class AdrEingrenzFilterFeldEingrenzung
     ''' </summary>
     Public Function GetFilterVergleichBis() As String
         Dim FieldNameInclUserDef As String = GetFeldNameInclUserDef()
-        If Basis.Datentypen.UtilArray.IsElementInArray(NumericFelder, m_FilterFeldName) OrElse Basis.Datentypen.UtilArray.IsElementInArray(DateFelder, m_FilterFeldName) OrElse FieldNameInclUserDef = "UserDef11" OrElse FieldNameInclUserDef = "UserDef12" Then
+        If Quatero.Basis.Datentypen.UtilArray.IsElementInArray(NumericFelder, m_FilterFeldName) OrElse Quatero.Basis.Datentypen.UtilArray.IsElementInArray(DateFelder, m_FilterFeldName) OrElse FieldNameInclUserDef = "UserDef11" OrElse FieldNameInclUserDef = "UserDef12" Then
             '--- Bei Zahlenfeldern oder Datumsfeldern hier keine Z-Konvertierung
             Return m_FilterVergleichBis
         End If

@@ -145,3 +145,12 @@ Public Class BonitätsGruppe
         End Set
     End Property
 End Class
+
+''' <summary>
+''' The Bonitätsgruppen rows of BonitätPictureBox, keyed by Stufe as a string (CStr(Bonität)).
+''' </summary>
+Public Class BonitätsGruppeCollection : Inherits ObjectModel.KeyedCollection(Of String, BonitätsGruppe)
+    Protected Overrides Function GetKeyForItem(ByVal item As BonitätsGruppe) As String
+        Return CStr(item.Stufe)
+    End Function
+End Class

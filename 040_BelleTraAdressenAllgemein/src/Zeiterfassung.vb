@@ -65,7 +65,7 @@ Public Class Zeiterfassung
     Public Function AktiveMitarbeiterAbmelden(Optional ByVal NurCheck As Boolean = False) As Boolean
         AktiveMitarbeiterAbmelden = False
         ' Only staff (group 4) with a weekly or monthly target are handled.
-        Dim dt As DataTable = Datenbank.SQLConnect.GetData($"SELECT Nummer From Adressen Where Gruppe=4 AND (isnull(SollMengeMonat,0)<>0 OR isnull(SollMengeWoche,0)<>0) Order BY Suchname", False)
+        Dim dt As DataTable = AdrConnect.SqlConnector.GetData($"SELECT Nummer From Adressen Where Gruppe=4 AND (isnull(SollMengeMonat,0)<>0 OR isnull(SollMengeWoche,0)<>0) Order BY Suchname", False)
 
         For Each Dr As DataRow In dt.Rows
             Me.AdrNummer = Dr("Nummer")
@@ -102,7 +102,7 @@ Public Class Zeiterfassung
     Public Function Get_Status() As eMitarbeiterStatus
         Get_Status = eMitarbeiterStatus.Abwesend
         ' Today's entries, newest first; the first open working or pause entry decides the status.
-        Dim dt As DataTable = SQLConnect.GetData("Select * from Adressen_Personal_Zeiten WHERE AdrNummer=" & AdrNummer & " And AdrGruppe=" & Me.AdrGruppe & " And Datediff(d, [Adressen_Personal_Zeiten].BuchungsDatum,'" & Now() & "')=0 ORDER BY ID DESC", False)
+        Dim dt As DataTable = AdrConnect.SqlConnector.GetData("Select * from Adressen_Personal_Zeiten WHERE AdrNummer=" & AdrNummer & " And AdrGruppe=" & Me.AdrGruppe & " And Datediff(d, [Adressen_Personal_Zeiten].BuchungsDatum,'" & Now() & "')=0 ORDER BY ID DESC", False)
         If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
             ' When no entry is open, the loop runs on to the oldest row. That row's kind then
             ' gives Abwesend, or Undefiniert for Urlaub or Krank.
@@ -140,7 +140,7 @@ Public Class Zeiterfassung
         ' Read before booking, since a stop closes the entry and the lookup would then find no
         ' open one.
         Dim AngemeldetVon_ZeitBuchung As DateTime = Me.getAngemeldetVonZeit(Now, ZeitArt)
-        Dim dt As DataTable = SQLConnect.GetData("Select * from Adressen WHERE Nummer=" & AdrNummer & " And Gruppe=" & Me.AdrGruppe, False)
+        Dim dt As DataTable = AdrConnect.SqlConnector.GetData("Select * from Adressen WHERE Nummer=" & AdrNummer & " And Gruppe=" & Me.AdrGruppe, False)
         If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
             ' Example: Von 08:00 with ExtraZeit 15 gives Von and Bis 08:15 and the remark " +15";
             ' the evening bonus is then left out.
@@ -223,7 +223,7 @@ Public Class Zeiterfassung
             If DateDiff(DateInterval.Minute, vonA, Bis) < 3 Then
                 If EvrovanMsgBox.Show("Es sind seit dem Start weniger als 3 Minuten vergangen", EvrovanMsgBoxStyle.ButtonYesNo, "Zeit löschen - Fehler", "Zeit weiter laufen lassen", "Zeit unter 3 Minuten") = EvrovanMsgBoxResult.EvrovanYes Then
 
-                    SQLConnect.RunSql("Delete From Adressen_Personal_Zeiten WHERE ID=" & ID_Aktuell, True, True, 30)
+                    AdrConnect.SqlConnector.RunSql("Delete From Adressen_Personal_Zeiten WHERE ID=" & ID_Aktuell, True, True, 30)
                     Result.OK = True
                     Result.ZeitGelöscht = True
                     Return Result

@@ -216,9 +216,9 @@ Public Class POSClient
 
         If Not OnlySetGUID Then
             If System.IO.File.Exists(Application.StartupPath & "\POSClientConfig.xml") Then
-                Config = DirectCast(clsXML.XMLDeserialize(Application.StartupPath & "\POSClientConfig.xml", Config.GetType), POSSetting)
+                Config = DirectCast(New clsXML().XMLDeserialize(Application.StartupPath & "\POSClientConfig.xml", Config.GetType), POSSetting)
             Else
-                clsXML.XMLSerialize(Config, Application.StartupPath & "\POSClientConfig.xml")
+                Call New clsXML().XMLSerialize(Config, Application.StartupPath & "\POSClientConfig.xml")
             End If
         End If
 
@@ -258,7 +258,7 @@ Public Class POSClient
         Config.BondruckerSchneidet = check_BondruckerSchneidet.Checked
         Config.BonDruckerTyp = getBondruckerTyp(cmb_DruckerTyp.Text)
 
-        clsXML.XMLSerialize(Config, Application.StartupPath & "\POSClientConfig.xml")
+        Call New clsXML().XMLSerialize(Config, Application.StartupPath & "\POSClientConfig.xml")
 
     End Sub
 
@@ -328,7 +328,7 @@ Public Class POSClient
 
         cmb_DisplayTyp.Items.Add(SerialPortClient.KassenDisplayConfig.LRS300LRS10S12CR.ToString)
 
-        cmb_DisplayTyp.Items.Add(SerialPortClient.KassenDisplayConfig.NOTDEFINED.ToString)
+        cmb_DisplayTyp.Items.Add(SerialPortClient.KassenDisplayConfig.NODISPLAY.ToString)
     End Sub
 
     Private Sub loadBonDruckerTypen()
@@ -444,11 +444,11 @@ Public Class POSClient
                 Return SerialPortClient.KassenDisplayConfig.LD232
             Case SerialPortClient.KassenDisplayConfig.LD2XX.ToString
                 Return SerialPortClient.KassenDisplayConfig.LD2XX
-            Case SerialPortClient.KassenDisplayConfig.NOTDEFINED.ToString
-                Return SerialPortClient.KassenDisplayConfig.NOTDEFINED
+            Case SerialPortClient.KassenDisplayConfig.NODISPLAY.ToString
+                Return SerialPortClient.KassenDisplayConfig.NODISPLAY
 
             Case Else
-                Return SerialPortClient.KassenDisplayConfig.NOTDEFINED
+                Return SerialPortClient.KassenDisplayConfig.NODISPLAY
         End Select
 
 

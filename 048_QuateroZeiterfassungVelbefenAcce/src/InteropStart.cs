@@ -182,7 +182,7 @@ namespace Quatero.Zeiterfassung.Velbefen.Access
                         {
 
                             EvrovanMsgBox.Show("Bitte Wolkenbau Cloud Zugangsdaten eintragen!");
-                            Quatero.Basis.Vorgaben.VorgabeApp.OpenVorgabewerte(Basis.Vorgaben.VorgabeParentNode.Velbefen, "Velbefen", true);
+                            Quatero.Basis.Vorgaben.VorgabeApp.OpenVorgabewerte(Basis.Vorgaben.VorgabeParentNode.Zeiterfassung, "Velbefen", true);
                             // GetVelbefenConString muss dann startConnection nochmal öffnen und schliessen 
                             return GetVelbefenConString(false);
                         }
@@ -211,9 +211,9 @@ namespace Quatero.Zeiterfassung.Velbefen.Access
                     VelbefenConString = (string)startCommand.ExecuteScalar();
                     if (VelbefenConString == null)
                     {
-                        if (EvrovanMsgBox.Show("Ihre Kundendaten stimmen nicht, bitte überprüfen Sie die Einstellungen", EvrovanMsgBoxStyle.YesNo, "Einstellungen", "OK", "Falsche Kundendaten!") == EvrovanMsgBoxResult.Yes)
+                        if (EvrovanMsgBox.Show("Ihre Kundendaten stimmen nicht, bitte überprüfen Sie die Einstellungen", EvrovanMsgBoxStyle.ButtonYesNo, "Einstellungen", "OK", "Falsche Kundendaten!") == EvrovanMsgBoxResult.EvrovanYes)
                         {
-                            Quatero.Basis.Vorgaben.VorgabeApp.OpenVorgabewerte(Basis.Vorgaben.VorgabeParentNode.Velbefen, "Velbefen", true);
+                            Quatero.Basis.Vorgaben.VorgabeApp.OpenVorgabewerte(Basis.Vorgaben.VorgabeParentNode.Zeiterfassung, "Velbefen", true);
                             // Retries once after the user edits the settings; the retry can still
                             // show this prompt again, since only the missing-data prompt checks
                             // oeffneVorgaben.

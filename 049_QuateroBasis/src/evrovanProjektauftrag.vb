@@ -31,6 +31,7 @@ Public Class evrovanProjektauftrag
         ''' <summary>
         ''' Project statuses run from 10 to 80 in steps of 10; Regie statuses use 0 to 11.
         ''' </summary>
+        StatusNichtFestgelegt = 0
         MinStatus = 10
         StatusBlankett = 10
         StatusAngebot = 20

@@ -33,6 +33,25 @@ Public Enum AuftragPositionsarten
     PositionsartVonBis = 260
 
     ''' <summary>
+    ''' Small-order (Kleinteil) line kinds with no twin above: package, sub-report sum, discount,
+    ''' special service, head line, award text, comment link, assembly and single lines of outside
+    ''' systems, set-article footer, small-price assembly, internal order number and commission.
+    ''' </summary>
+    Paket = 270
+    Sumzsubreport = 280
+    Rabatt = 290
+    Sonderleistung = 300
+    Kopfposition = 310
+    PraemierteText = 320
+    EMMarker_KommentarLink_10 = 330
+    Zusammenstellung_itemWorksTyp = 340
+    Einzelposition_0Sort_0 = 350
+    Setartikelfuss = 360
+    Kleinpreise_Baugruppe = 370
+    InterneBestellnummer = 380
+    Provision = 390
+
+    ''' <summary>
     ''' The hierarchy bounds reuse existing values: Z_MinHierarchiestufe is 10 (Z_Titel) and
     ''' Z_MaxHierarchiestufe is 40 (Z_Hauptabschnitt), so the range 10 to 40 excludes Z_HStufe1 to
     ''' 5.

@@ -72,12 +72,12 @@ Public Class clsProjektRegieZwischenablage
     ''' first match's FirmenBez. Otherwise nothing happens.
     ''' </summary>
     Public Sub AddWarenkorb(ByVal WarenkorbID As clsWarenkorb_KopfEntity)
-        Dim objHändler As tblHändler_DATANORMOnline.Händler_DatanormOnlineDataTable
-        Dim taHändler As New tblHändler_DATANORMOnlineTableAdapters.Händler_DatanormOnlineTableAdapter
+        Dim objHändler As Quatero.Artikel.Daten.Händler_DatanormOnline.Händler_DatanormOnlineDataTable
+        Dim taHändler As New Quatero.Artikel.Daten.Händler_DatanormOnlineTableAdapters.Händler_DatanormOnlineTableAdapter
         objHändler = taHändler.GetDataByHKZ(WarenkorbID.EmpfängerHKZ)
         taHändler = Nothing
         If objHändler.Rows.Count > 0 Then
-            Dim objHDR As tblHändler_DATANORMOnline.Händler_DatanormOnlineRow
+            Dim objHDR As Quatero.Artikel.Daten.Händler_DatanormOnline.Händler_DatanormOnlineRow
             objHDR = objHändler.Rows(0)
             EmpfangeneWarenkoerbe.Add(New clsWarenkorbZwischenablageItem(WarenkorbID, objHDR.FirmenBez))
         End If

@@ -96,7 +96,7 @@ Public Class clsErPLabelVerarbeitung
             Else   'neuen Auftrag anlegen, falls eine neue Position dabei ist -> Es kommen alle Infos IMMER aus dem Heizungslabel!
                 ' A new position is created and added to the collection before any field is
                 ' set, because the article lookup below goes through ParentPositionCollection.
-                objKleinteilElemente = New clsKleinteilElementeEntity(posCollection, AuftragPositionsarten.Kleinteil, True)
+                objKleinteilElemente = New clsKleinteilElementeEntity(posCollection, Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Pos, True)
                 posCollection.Add(objKleinteilElemente)
 
                 With objKleinteilElemente.Heatinglabel

@@ -127,7 +127,7 @@ Public Class clsKT_ABA_TerminEntity
             PropertyChanged(cIsAktuellerTermin)
             ' Needs ParentCollection and its Regieauftrag to be set, like every member that
             ' goes through ParentCollection.
-            ParentCollection.Regieauftrag.RaiseEvent_SonstKeyChanged(TypAuftragStatus.NotSet, "", "")
+            ParentCollection.Regieauftrag.RaiseEvent_SonstKeyChanged(TypAuftragStatus.StatusNichtFestgelegt, "", "")
         End Set
         Get
             Return LfdNr = ParentCollection.Regieauftrag.RegieDaten.LfdNr_Termin

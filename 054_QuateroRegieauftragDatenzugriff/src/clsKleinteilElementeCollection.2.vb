@@ -68,7 +68,7 @@ Partial Public Class clsKleinteilElementeCollection
         End Set
     End Property
 
-    Public Property AuftragNr As String Implements IEvrovanDataCollection.AuftragNr
+    Public Property AuftragNr As String Implements IEvrovanDataCollection.AuftragNr, IProjektRegiePositionCollection.AuftragNr
 
     Public Property CheckFremdUpdates As Boolean
 
@@ -86,7 +86,7 @@ Partial Public Class clsKleinteilElementeCollection
     End Property
 
     Private blnManuellePositionEingabe As Boolean
-    Public Property ManuellePositionEingabe As Boolean Implements IProjektRegiePositionCollection.ManuellePositionEingabe
+    Public Property ManuellePositionEingabe As Boolean
         Get
             Return blnManuellePositionEingabe
         End Get
@@ -102,7 +102,7 @@ Partial Public Class clsKleinteilElementeCollection
         objPosLagerbuchungen = Nothing
     End Sub
 
-    Public ReadOnly Property PosLagerbuchungen As DataView Implements IPosZusammenstellen.PosLagerbuchungen
+    Public ReadOnly Property PosLagerbuchungen As DataView
         Get
             ' Loaded on first access and then kept until RefreshPosLagerbuchungen is called, so
             ' bookings made later are not shown until then.
@@ -118,7 +118,7 @@ Partial Public Class clsKleinteilElementeCollection
     End Property
 
     Dim objPosCUDataTable As Datenzugriff.tblKleinteil_Positionen_CU.Kleinteil_Positionen_CUDataTable
-    Public ReadOnly Property PosCUDataTable As Datenzugriff.tblKleinteil_Positionen_CU.Kleinteil_Positionen_CUDataTable Implements IPosZusammenstellen.PosCUDataTable
+    Public ReadOnly Property PosCUDataTable As Datenzugriff.tblKleinteil_Positionen_CU.Kleinteil_Positionen_CUDataTable
         Get
             ' Loaded once by AuftragNr on first access and kept for the life of this collection.
             If objPosCUDataTable Is Nothing Then
@@ -140,7 +140,7 @@ Partial Public Class clsKleinteilElementeCollection
     ''' <summary>
     ''' Bearbeiten der Position erlaubt?
     ''' </summary>
-    Public ReadOnly Property AllowEdit As Boolean Implements IProjektRegiePositionCollection.AllowEdit
+    Public ReadOnly Property AllowEdit As Boolean
         Get
             ' False while no Regieauftrag is attached, so appending and deleting are refused too.
             Return Regieauftrag IsNot Nothing AndAlso Regieauftrag.BearbeitungErlaubt
@@ -150,19 +150,19 @@ Partial Public Class clsKleinteilElementeCollection
     ''' <summary>
     ''' Append erlaubt?
     ''' </summary>
-    Public ReadOnly Property AllowPosAppend As Boolean Implements IPosZusammenstellen.AllowPosAppend
+    Public ReadOnly Property AllowPosAppend As Boolean Implements IProjektRegiePositionCollection.AllowPosAppend
         Get
             Return AllowEdit
         End Get
     End Property
 
-    Public ReadOnly Property AllowDelete As Boolean Implements IPosZusammenstellen.AllowDelete
+    Public ReadOnly Property AllowDelete As Boolean
         Get
             Return AllowEdit
         End Get
     End Property
 
-    Public Property EKAnzeigen As Boolean Implements IPosZusammenstellen.EKAnzeigen
+    Public Property EKAnzeigen As Boolean
         Get
             Return blnEKAnzeigen
         End Get
@@ -239,7 +239,7 @@ Partial Public Class clsKleinteilElementeCollection
             Dim blnNeuNummerieren As Boolean = False
             ' Text lines, positions already owned by another collection and temporarily deleted
             ' positions are not treated as new. They go to PositionMultisPruefen instead.
-            If objNewPos IsNot Nothing AndAlso objNewPos.Zeilentyp <> AuftragPositionsarten.PraemierteText AndAlso objNewPos.ParentPositionCollection Is Nothing AndAlso Not objNewPos.TempDelete Then
+            If objNewPos IsNot Nothing AndAlso objNewPos.Zeilentyp <> Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.PraemierteText AndAlso objNewPos.ParentPositionCollection Is Nothing AndAlso Not objNewPos.TempDelete Then
                 ' Only a position without a DataRow is really new and gets a row, counter and
                 ' number here.
                 If objNewPos.Row Is Nothing Then

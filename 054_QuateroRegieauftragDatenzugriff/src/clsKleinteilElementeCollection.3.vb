@@ -13,7 +13,7 @@ Partial Public Class clsKleinteilElementeCollection
     Implements IGOBDDatenquelle, IEvrovanProgressBar, IPosZusammenstellen, IEvrovanDataCollection, IProjektRegiePositionCollection, System.ComponentModel.INotifyPropertyChanged
 #Region "IProjektRegiePositionCollection Members"
     Public Event StrukturChanged As StrukturChangedEventHandler
-    Public Sub RaiseEvent_StrukturChanged() Implements IProjektRegiePositionCollection.RaiseEvent_StrukturChanged
+    Public Sub RaiseEvent_StrukturChanged()
         RaiseEvent StrukturChanged()
     End Sub
     Public Event SelectPosition As SelectPositionEventHandler

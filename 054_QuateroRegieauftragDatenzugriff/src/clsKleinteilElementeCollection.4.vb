@@ -263,7 +263,7 @@ Partial Public Class clsKleinteilElementeCollection
     ''' The positions table is written first, then each item's heating-label data, then the three
     ''' detail tables.
     ''' </summary>
-    Public Sub SaveChanges() Implements Quatero.ProjektRegieauftrag.Basis.IProjektRegiePositionCollection.SaveChanges
+    Public Sub SaveChanges()
         Dim TA As New tblKleinteilElementeTableAdapters.KleinteilElementeTableAdapter
         TA.Update(Regieauftrag.PositionenTable)
         For Each listItem In Me
@@ -291,7 +291,7 @@ Partial Public Class clsKleinteilElementeCollection
     ''' alle selectierten Positionen ins Heizungslabel zusammenstellen
     ''' </summary>
     ''' <returns></returns>
-    Public Function GewaehltePositionenInHeadinglabelUebertragen() As Integer Implements IPosZusammenstellen.GewaehltePositionenInHeadinglabelUebertragen
+    Public Function GewaehltePositionenInHeadinglabelUebertragen() As Integer
         ' One head record is created for the first selected item, even if none of the selected
         ' items is heating-label relevant. With no selection nothing is created and 0 is returned.
         Dim objItem As clsKleinteilElementeEntity
@@ -389,7 +389,7 @@ Partial Public Class clsKleinteilElementeCollection
     End Property
 
 
-    Public Sub Requery() Implements IGOBDDatenquelle.Requery
+    Public Sub Requery()
         Try
             ' Changes are saved before reloading. Any exception is swallowed, so a failed save
             ' also skips the reload.
@@ -421,7 +421,7 @@ Partial Public Class clsKleinteilElementeCollection
         End If
 
         'Def objekt,  einbauen für Liste bearbeiten Schaltfläche oben war in Terminplanung Standard2005
-        MyBase.Add(New clsKleinteilElementeEntity(Me, AuftragPositionsarten.Kopf))
+        MyBase.Add(New clsKleinteilElementeEntity(Me, Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Kopfposition))
 
         For Each objRow As tblKleinteilElemente.KleinteilElementeRow In (From s In CType(objTable, tblKleinteilElemente.KleinteilElementeDataTable) Select s Order By s.LaufendeNummer).ToList
             If VonLfdNr <= objRow.LaufendeNummer AndAlso objRow.LaufendeNummer <= BisLfdNr Then
@@ -458,7 +458,7 @@ Partial Public Class clsKleinteilElementeCollection
         blnInitialLadung = False
     End Sub
 
-    Public Sub PositionenPrüfen() Implements IPosZusammenstellen.PositionenPrüfen
+    Public Sub PositionenPrüfen()
         If Me.XRechnungBedingungenPruefen Then
             objOZIndex = GetOZIndex()
         End If

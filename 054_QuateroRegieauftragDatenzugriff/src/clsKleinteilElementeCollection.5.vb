@@ -25,7 +25,7 @@ Partial Public Class clsKleinteilElementeCollection
 
 	'öffnen mit alle Positionen oder mit start-und Ende-Lfd.Nr.
 	Public Function SetAuftragDaten(ByVal AAuftragNr As String) _
-	 As Boolean Implements IProjektRegiePositionCollection.SetAuftragDaten
+	 As Boolean
 		Dim cmdAdapter As New tblKleinteilElementeTableAdapters.KleinteilElementeTableAdapter
 		Try
 			Dim objAdapter As New tblKleinteil_Positionen_HLTableAdapters.Kleinteil_Positionen_HLTableAdapter
@@ -44,7 +44,7 @@ Partial Public Class clsKleinteilElementeCollection
 		End Try
 	End Function
 	Public Function SetAuftragDaten(ByVal AAuftragNr As String, ByVal VonLfdNr As Integer, ByVal BisLfdNr As Integer) _
-	 As Boolean Implements IProjektRegiePositionCollection.SetAuftragDaten
+	 As Boolean
 		Dim cmdAdapter As New tblKleinteilElementeTableAdapters.KleinteilElementeTableAdapter
 		Try
 			Dim objAdapter As New tblKleinteil_Positionen_HLTableAdapters.Kleinteil_Positionen_HLTableAdapter
@@ -273,12 +273,12 @@ Partial Public Class clsKleinteilElementeCollection
 	'hier werden die methoden des IEvrovanProgressBar fertig gemacht
 
 	Private objProgressBar As VerarbeitungLaeuftFenster
-	Sub OpenProgressBar() Implements IEvrovanProgressBar.OpenProgressBar
+	Sub OpenProgressBar()
 		objProgressBar = VerarbeitungLaeuftFenster.Show(Me)
 		objProgressBar.Show()
 	End Sub
 
-	Sub CloseProgressBar() Implements IEvrovanProgressBar.CloseProgressBar
+	Sub CloseProgressBar()
 		If Not objProgressBar Is Nothing Then objProgressBar.Close()
 		objProgressBar = Nothing
 
@@ -293,7 +293,7 @@ Partial Public Class clsKleinteilElementeCollection
 	End Function
 
 	Private intAktCountCopyMovePos As Integer = 0
-	Public Property TotalRecords As Integer
+	Public Property TotalRecords As Integer Implements IEvrovanProgressBar.TotalRecords
 		Get
 			Return intAktCountCopyMovePos
 		End Get
@@ -317,7 +317,7 @@ Partial Public Class clsKleinteilElementeCollection
 	Protected Sub AfterCopyPositionen(ByVal C As ICollection, ByVal EinfügenVor As clsBasePosition)
 		AuftragKalkulieren()
 	End Sub
-	Sub CopyPositionen(ByVal PosToCopyCol As Microsoft.VisualBasic.Collection, ByVal EinfügenVor As clsBaseProjektRegiePosition)
+	Sub CopyPositionen(ByVal PosToCopyCol As Microsoft.VisualBasic.Collection, ByVal EinfügenVor As clsBaseProjektRegiePosition) Implements IProjektRegiePositionCollection.CopyPositionen
 		CopyPositionen(PosToCopyCol, EinfügenVor, ProjektRegieGlobals.TypPositionKopieroptionen.VonProjekt_Rechnung_nach_Gutschrift)
 	End Sub
 
@@ -332,7 +332,7 @@ Partial Public Class clsKleinteilElementeCollection
 		' This opens a gap of intAktCountCopyMovePos numbers. It walks back from the last
 		' position, adds the count to each LaufendeNummer and saves each row at once. It stops
 		' after the target row, or at the overall calculation line.
-		If Not EinfügenVor Is Nothing AndAlso CType(EinfügenVor, clsKleinteilElementeEntity).Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Kopfposition Then
+		If Not EinfügenVor Is Nothing AndAlso CType(EinfügenVor, clsKleinteilElementeEntity).Zeilentyp <> Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Kopfposition Then
 			Dim objAdapter As New tblKleinteilElementeTableAdapters.KleinteilElementeTableAdapter
 			Dim Pos As clsKleinteilElementeEntity = Regieauftrag.Positionen.Last
 			While Not Pos Is Nothing AndAlso
@@ -469,8 +469,8 @@ Partial Public Class clsKleinteilElementeCollection
 				NoRenumber = False
 
 			End If
-			If NewPos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Textpos_KopieElemente OrElse
-			   NewPos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Textpos_ZwischenElement Then
+			If NewPos.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag OrElse
+			   NewPos.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme Then
 				' This points VonPos and BisPos at the copies of the range ends, found through
 				' Tag. A source's Tag holds its copy only once that source has gone through this
 				' loop. So only range ends that are copied earlier in PosToCopyCol are taken over.
@@ -529,8 +529,8 @@ Partial Public Class clsKleinteilElementeCollection
 				'die einfügende Position einfügen
 				'!!!!!!! NÖTIG für die gültigkeitsbereichsbeausigung 
 				For Each KleinteilElementeEntity As clsKleinteilElementeEntity In Me
-					If KleinteilElementeEntity.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Textpos_KopieElemente OrElse
-					  KleinteilElementeEntity.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Textpos_ZwischenElement Then
+					If KleinteilElementeEntity.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag OrElse
+					  KleinteilElementeEntity.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme Then
 						If KleinteilElementeEntity.VonPosition.Equals(PosToMove) OrElse
 					  KleinteilElementeEntity.BisPosition.Equals(PosToMove) Then
 							KleinteilElementeEntity.InitEingrenzungsCollections()
@@ -557,7 +557,7 @@ Partial Public Class clsKleinteilElementeCollection
 				If EinfügenVor Is Nothing OrElse EinfügenVor.NextPosition Is Nothing Then
 					'der Collection hinzufügen
 					MyBase.Add(NewPos)
-				ElseIf EinfügenVor.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Kopfposition Then
+				ElseIf EinfügenVor.Zeilentyp = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Kopfposition Then
 					' Items.Insert changes the inner list directly and raises no CollectionChanged
 					' event. Only StrukturChanged below signals the change.
 					Me.Items.Insert(Me.Items.IndexOf(CType(EinfügenVor.NextPosition, clsKleinteilElementeEntity)), NewPos)

@@ -16,7 +16,7 @@ Partial Public Class clsKleinteilElementeCollection
     Implements IGOBDDatenquelle, IEvrovanProgressBar, IPosZusammenstellen, IEvrovanDataCollection, IProjektRegiePositionCollection, System.ComponentModel.INotifyPropertyChanged
 
     ' IPosZusammenstellen
-    Public Function SortPosToMoveCol(PosToMoveCol As Microsoft.VisualBasic.Collection) As Microsoft.VisualBasic.Collection Implements IPosZusammenstellen.SortPosToMoveCol
+    Public Function SortPosToMoveCol(PosToMoveCol As Microsoft.VisualBasic.Collection) As Microsoft.VisualBasic.Collection
 
         Dim PosColSortiert As New Microsoft.VisualBasic.Collection
         Dim objExist As clsBasePosition
@@ -54,13 +54,13 @@ Partial Public Class clsKleinteilElementeCollection
         ' never recorded, matching ItemAllowDelete.
         For Each obj In Items
             If TypeOf obj Is clsKleinteilElementeEntity Then
-                If Not CType(obj, clsKleinteilElementeEntity).Zeilentyp = AuftragPositionsarten.Kalkulationsobjektzeile Then
+                If Not CType(obj, clsKleinteilElementeEntity).Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Gesamtkalkulation Then
                     objLastLöschItems.Add(CType(obj, clsKleinteilElementeEntity))
                 End If
             End If
         Next
     End Sub
-    Public Function ItemsLoeschenFrage(Items As IList) As Boolean
+    Public Function ItemsLoeschenFrage(Items As IList) As Boolean Implements IEvrovanDataCollection.ItemsLoeschenFrage
         ' Recorded before the question, so the list is replaced even when the user declines.
         SetLastLöschItems(Items)
         If Items.Count > 1 Then
@@ -85,7 +85,7 @@ Partial Public Class clsKleinteilElementeCollection
         If TryCast(Item, clsKleinteilElementeEntity) Is Nothing Then
             Return False
         End If
-        ItemAllowDelete = AllowDelete AndAlso Not CType(Item, clsKleinteilElementeEntity).Zeilentyp = AuftragPositionsarten.Kalkulationsobjektzeile
+        ItemAllowDelete = AllowDelete AndAlso Not CType(Item, clsKleinteilElementeEntity).Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Gesamtkalkulation
     End Function
 
     Public Sub AfterDelete() Implements IEvrovanDataCollection.AfterDelete
@@ -96,7 +96,7 @@ Partial Public Class clsKleinteilElementeCollection
     ''' <summary>
     ''' Die Positionen erhalten eine Neue Lfd Numemer
     ''' </summary>
-    Public Sub NeuNummerieren() Implements IPosZusammenstellen.NeuNummerieren
+    Public Sub NeuNummerieren()
         Dim objPos As clsKleinteilElementeEntity
         Dim LfdNummer As Integer = 0
         Dim LfdRenumber As Integer = 0
@@ -182,11 +182,11 @@ Partial Public Class clsKleinteilElementeCollection
 
     ' PropertyChanged
     Private Event CallPropertyChanged As System.ComponentModel.PropertyChangedEventHandler Implements System.ComponentModel.INotifyPropertyChanged.PropertyChanged
-    Public Sub MyPropertyChanged(Name As String) Implements IProjektRegiePositionCollection.MyPropertyChanged
+    Public Sub MyPropertyChanged(Name As String)
         RaiseEvent CallPropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs(Name))
     End Sub
     Public Function CreatePosition(NewRow As Boolean) As clsBaseProjektRegiePosition Implements IProjektRegiePositionCollection.CreatePosition
-        Dim objPos As New clsKleinteilElementeEntity(Me, AuftragPositionsarten.Normalposition, NewRow)
+        Dim objPos As New clsKleinteilElementeEntity(Me, Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Pos, NewRow)
         Return objPos
     End Function
     Public Overloads Sub Insert(E() As clsBaseProjektRegiePosition, EinfügenVor As clsBaseProjektRegiePosition) Implements IProjektRegiePositionCollection.Insert
@@ -196,7 +196,7 @@ Partial Public Class clsKleinteilElementeCollection
             positions.Add(objPos)
         Next
 
-        CopyPositionen(positions, EinfügenVor, ProjektRegieGlobals.TypPositionKopieroptionen.AlleOptionenKopieren)
+        CopyPositionen(positions, EinfügenVor, ProjektRegieGlobals.TypPositionKopieroptionen.AllesKopieren)
     End Sub
 
 End Class

@@ -24,7 +24,7 @@ Partial Public Class clsKleinteilElementeCollection
     ''' <param name="FileName"></param>
     ''' <param name="EinfügenVor"></param>
     ''' <remarks></remarks>
-    Public Sub DropFile(FileName As String, EinfügenVor As clsBasePosition) Implements IProjektRegiePositionCollection.DropFile
+    Public Sub DropFile(FileName As String, EinfügenVor As clsBasePosition)
         Dim Endung As clsBaseFileImportExport.TypSchnittstellendateiArt
         ' If no import interfaces are configured, every dropped file is ignored, Doozer files
         ' included.
@@ -64,7 +64,7 @@ Partial Public Class clsKleinteilElementeCollection
         Dim FeldName As String = ""
         Dim ZeilenText As String = ""
 
-        If LetztErzeugtePos IsNot Nothing AndAlso LetztErzeugtePos.Zeilentyp = AuftragPositionsarten.Überschrift Then
+        If LetztErzeugtePos IsNot Nothing AndAlso LetztErzeugtePos.Zeilentyp = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Z_HStufe1 Then
             LetztErzeugtePos = Nothing
         End If
         DoozerFelderText.Save()
@@ -122,7 +122,7 @@ Partial Public Class clsKleinteilElementeCollection
         Dim LetzterEintrag As List(Of Integer) = Nothing
         ' Items are re-added in order-number order because CopyPositionen inserts them in the
         ' order of the collection.
-        Liste = clsBasePositionCollection.ArtikelUGS_ToCollection(Quatero.Artikel.Daten.ArtikelSuche.AufrufModul.Projekt, Me, True, LetzterEintrag)
+        Liste = Quatero.ProjektRegieauftrag.Basis.clsBasePositionCollection.ArtikelUGS_ToCollection(Quatero.Artikel.Daten.ArtikelSuche.AufrufModul.Projekt, Me, True, LetzterEintrag)
         Dim y = From s In Liste Order By s.BestellNummer
         Dim SortierteListe = y.ToList()
 
@@ -134,7 +134,7 @@ Partial Public Class clsKleinteilElementeCollection
         ' Only the first header row for this program instance is used. If there is no row,
         ' nothing is written: no address, no special remark and no positions, even though the
         ' file has already been read.
-        DoozerTB = SqlConnect.OpenDataset("SELECT TOP 1 * FROM Doozer_AuftragKopf WHERE ProgID='" & Replace(Globals.ProgID, "'", "''") & "'").Tables(0)
+        DoozerTB = SqlConnect.OpenDataset("SELECT TOP 1 * FROM Doozer_AuftragKopf WHERE ProgID='" & Replace(Quatero.Basis.App.Globals.ProgID, "'", "''") & "'").Tables(0)
 
         If DoozerTB.Rows.Count > 0 Then
             With Regieauftrag.Adresse3
@@ -148,7 +148,7 @@ Partial Public Class clsKleinteilElementeCollection
                 ' The remark holds only the start and end milestone lines, which are indexes 9
                 ' and 10.
                 .Bemerkung = ReplaceDoozerPlatzhalter(DoozerTB.Rows(0), Feldnamen(9).Wert) & ReplaceDoozerPlatzhalter(DoozerTB.Rows(0), Feldnamen(10).Wert)
-                DirectCast(Regieauftrag.Adresse3, clsBaseDatenhandling).SaveChanges()
+                DirectCast(Regieauftrag.Adresse3, Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling).SaveChanges()
             End With
             For i = 0 To UBound(Feldnamen)
                 ' Each "[P_<field>]" placeholder in the combined text is replaced with that
@@ -164,11 +164,11 @@ Partial Public Class clsKleinteilElementeCollection
             If Liste.Count > 0 Then
                 ' Items may only go below a heading, so insertion starts at the position after
                 ' it.
-                If AktPosition IsNot Nothing AndAlso AktPosition.Zeilentyp = AuftragPositionsarten.Überschrift Then
+                If AktPosition IsNot Nothing AndAlso AktPosition.Zeilentyp = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Z_HStufe1 Then
                     ' bei einer Überschrift darf nur darunter eingefügt werden
-                    CopyPositionen(Liste, AktPosition.NextPosition, TypPositionKopieroptionen.AmEndeEinfügenUndUmnummerieren Or TypPositionKopieroptionen.OptionFügeKapitelAnUeberschrift)
+                    CopyPositionen(Liste, AktPosition.NextPosition, ProjektRegieGlobals.TypPositionKopieroptionen.AmEndeEinfügenUndUmnummerieren Or ProjektRegieGlobals.TypPositionKopieroptionen.OptionFügeKapitelAnUeberschrift)
                 Else
-                    CopyPositionen(Liste, AktPosition, TypPositionKopieroptionen.AmEndeEinfügenUndUmnummerieren Or TypPositionKopieroptionen.OptionFügeKapitelAnUeberschrift)
+                    CopyPositionen(Liste, AktPosition, ProjektRegieGlobals.TypPositionKopieroptionen.AmEndeEinfügenUndUmnummerieren Or ProjektRegieGlobals.TypPositionKopieroptionen.OptionFügeKapitelAnUeberschrift)
 
                 End If
             End If
@@ -242,7 +242,7 @@ Partial Public Class clsKleinteilElementeCollection
         End Set
     End Property
 
-    Public Property UseArbeitswerte As Boolean
+    Public Property UseArbeitswerte As Boolean Implements IProjektRegiePositionCollection.UseArbeitswerte
         Get
             Return Regieauftrag.UseArbeitswerte
         End Get
@@ -252,7 +252,7 @@ Partial Public Class clsKleinteilElementeCollection
         End Set
     End Property
 
-    Public Property MinutenProArbeitswert As Double
+    Public Property MinutenProArbeitswert As Double Implements IProjektRegiePositionCollection.MinutenProArbeitswert
         Get
             Return Regieauftrag.MinutenProArbeitswert
         End Get
@@ -261,7 +261,7 @@ Partial Public Class clsKleinteilElementeCollection
             MyPropertyChanged("MinutenProArbeitswert")
         End Set
     End Property
-    Public Property PreisProArbeitswert As Double
+    Public Property PreisProArbeitswert As Double Implements IProjektRegiePositionCollection.PreisProArbeitswert
         Get
             Return Regieauftrag.PreisProArbeitswert
         End Get
@@ -274,7 +274,7 @@ Partial Public Class clsKleinteilElementeCollection
     ''' <summary>
     ''' Converts an amount from the order's house currency to its print currency.
     ''' </summary>
-    Public Function BetragInDruckwaehrung(B As Double, RundenAuf As Integer, Optional RundungsTabelleVerwenden As Boolean = False) As Double Implements IProjektRegiePositionCollection.BetragInDruckwaehrung
+    Public Function BetragInDruckwaehrung(B As Double, RundenAuf As Integer, Optional RundungsTabelleVerwenden As Boolean = False) As Double
         Return WährungsUmrechnung.Umrechnen(B, Regieauftrag.Hauswaehrung, Regieauftrag.Druckwaehrung, RundenAuf, RundungsTabelleVerwenden)
     End Function
 
@@ -284,7 +284,7 @@ Partial Public Class clsKleinteilElementeCollection
     ''' having a labour total, but a travel-zone match moves any item. With FuerTermin set,
     ''' items of other appointments are skipped entirely.
     ''' </summary>
-    Public Sub LohnPositionenAnEndeVerschieben(AbPosition As clsKleinteilElementeEntity, StundenLohnVerschieben As Boolean, ArbeitswerteVerschieben As Boolean, FuerTermin As clsKT_ABA_TerminEntity) Implements IPosZusammenstellen.LohnPositionenAnEndeVerschieben
+    Public Sub LohnPositionenAnEndeVerschieben(AbPosition As clsKleinteilElementeEntity, StundenLohnVerschieben As Boolean, ArbeitswerteVerschieben As Boolean, FuerTermin As clsKT_ABA_TerminEntity)
         Dim Pos As clsKleinteilElementeEntity = AbPosition
         Dim ZuVerschieben As New Collection()
         Dim SymbolOderStunden As Boolean
@@ -294,7 +294,7 @@ Partial Public Class clsKleinteilElementeCollection
             End If
             While Pos IsNot Nothing AndAlso Not Pos.IsRechAbschlussPosition
                 If FuerTermin Is Nothing OrElse Pos.TerminLfdNr = FuerTermin.LfdNr Then
-                    If Not Pos.IsPaketPos AndAlso ((StundenLohnVerschieben AndAlso Pos.Zeilentyp = AuftragPositionsarten.Montagezeit) OrElse (ArbeitswerteVerschieben AndAlso Pos.Zeilentyp = AuftragPositionsarten.Arbeitswert) OrElse Pos.LohnGP > 0) Then
+                    If Not Pos.IsPaketPos AndAlso ((StundenLohnVerschieben AndAlso Pos.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_StundenLohn) OrElse (ArbeitswerteVerschieben AndAlso Pos.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Arbeitswert) OrElse Pos.LohnGP > 0) Then
                         ZuVerschieben.Add(Pos)
                     Else
 
@@ -324,7 +324,7 @@ Partial Public Class clsKleinteilElementeCollection
         End If
     End Sub
 
-    Public Function GetLastPositionZuTermin(T As clsKT_ABA_TerminEntity) As clsKleinteilElementeEntity Implements IPosZusammenstellen.GetLastPositionZuTermin
+    Public Function GetLastPositionZuTermin(T As clsKT_ABA_TerminEntity) As clsKleinteilElementeEntity
         Dim ret As clsKleinteilElementeEntity = Nothing
         Dim P As clsKleinteilElementeEntity
         For i As Integer = 0 To Count - 1
@@ -338,12 +338,22 @@ Partial Public Class clsKleinteilElementeCollection
         Return ret
     End Function
 
-    Public Sub AnzahlLinkedPositionenGewaehltChanged(Sender As Object, AnzahlGewählt As Integer)
+    Public Sub AnzahlLinkedPositionenGewaehltChanged(Sender As Object, AnzahlGewählt As Integer) Implements IPosZusammenstellen.AnzahlLinkedPositionenGewaehltChanged
         Throw New NotImplementedException()
     End Sub
 
 
-    Private Sub AnzahlSelected1Changed(Sender As Object, AnzahlGewählt As Integer) Implements IPosZusammenstellen.AnzahlSelected1Changed
+    ''' <summary>
+    ''' Small-order lines hold no sub-positions (UnterstütztUnterpositionen is False), so there is
+    ''' no sub-position collection and no other positions collection to put together.
+    ''' </summary>
+    Public Function CreateUnterposCollection(ParentPos As clsBaseProjektRegiePosition) As Quatero.ProjektRegieauftrag.Basis.clsBasePositionCollection Implements IProjektRegiePositionCollection.CreateUnterposCollection
+        Return Nothing
+    End Function
+
+    Public Property PositionenCollection As Quatero.ProjektRegieauftrag.Basis.clsBasePositionCollection Implements IPosZusammenstellen.PositionenCollection
+
+    Private Sub IPosZusammenstellen_AnzahlSelected1Changed(Sender As Object, AnzahlGewählt As Integer) Implements IPosZusammenstellen.AnzahlSelected1Changed
         Throw New NotImplementedException()
     End Sub
 
@@ -359,7 +369,7 @@ Partial Public Class clsKleinteilElementeCollection
         End Get
     End Property
 
-    Public Property RohstoffeKalkulieren As Boolean
+    Public Property RohstoffeKalkulieren As Boolean Implements IProjektRegiePositionCollection.RohstoffeKalkulieren
         Get
             ' Without an order this returns False; the setter has no such check.
             If Regieauftrag IsNot Nothing Then
@@ -371,7 +381,7 @@ Partial Public Class clsKleinteilElementeCollection
         End Set
     End Property
 
-    Public ReadOnly Property VorgangArt As Byte
+    Public ReadOnly Property VorgangArt As Byte Implements IProjektRegiePositionCollection.VorgangArt
         Get
             ' Without an order this returns 0.
             If Regieauftrag IsNot Nothing Then
@@ -380,7 +390,7 @@ Partial Public Class clsKleinteilElementeCollection
         End Get
     End Property
 
-    Public Sub LangtextInKurztextUebernehmen(Optional ImmerÜbernehmen As Boolean = False) Implements IPosZusammenstellen.LangtextInKurztextUebernehmen
+    Public Sub LangtextInKurztextUebernehmen(Optional ImmerÜbernehmen As Boolean = False)
         If AllowEdit Then
             For Each pos In Items
                 ' The copy happens only when all three short lines are empty. Kurz3 is
@@ -393,7 +403,7 @@ Partial Public Class clsKleinteilElementeCollection
         End If
     End Sub
 
-    Public Sub KurztextInLangtextUebernehmen(Optional ImmerÜbernehmen As Boolean = False) Implements IPosZusammenstellen.KurztextInLangtextUebernehmen
+    Public Sub KurztextInLangtextUebernehmen(Optional ImmerÜbernehmen As Boolean = False)
         Dim s As String
         If AllowEdit Then
             For Each pos In Items
@@ -411,16 +421,16 @@ Partial Public Class clsKleinteilElementeCollection
         End If
     End Sub
 
-    Public Sub UpdatePositionenPreisanzeige() Implements IProjektRegiePositionCollection.UpdatePositionenPreisanzeige
+    Public Sub UpdatePositionenPreisanzeige()
         For Each Pos As clsKleinteilElementeEntity In Me
             Pos.UpdatePreisausgabe()
         Next
     End Sub
 
 
-    Public Property VorgabeMengeneinheit As String Implements IPosZusammenstellen.VorgabeMengeneinheit
+    Public Property VorgabeMengeneinheit As String
     Private strVorgabeHKZ As String
-    Public Property VorgabeHKZ As String Implements IPosZusammenstellen.VorgabeHKZ
+    Public Property VorgabeHKZ As String
         Get
             Return Me.strVorgabeHKZ
         End Get
@@ -430,7 +440,7 @@ Partial Public Class clsKleinteilElementeCollection
         End Set
     End Property
 
-    Public Property XRechnungBedingungenPruefen As Boolean Implements IPosZusammenstellen.XRechnungBedingungenPruefen
+    Public Property XRechnungBedingungenPruefen As Boolean Implements IProjektRegiePositionCollection.XRechnungBedingungenPruefen
         Get
             ' The value always comes from the order's e-invoice setting, and assigned values
             ' are not kept.
@@ -452,7 +462,7 @@ Partial Public Class clsKleinteilElementeCollection
     ''' <param name="OZAlt"></param>
     ''' <param name="Pos"></param>
     ''' <remarks></remarks>
-    Public Sub OZChanged(OZAlt As String, Pos As clsBaseProjektRegiePosition) Implements IProjektRegiePositionCollection.OZChanged
+    Public Sub OZChanged(OZAlt As String, Pos As clsBaseProjektRegiePosition)
         ' Keeps OZIndex in step when a position's OZ changes. Positions sharing an OZ are
         ' flagged IsGleicheOZPosition so they are treated as one OZ in the e-invoice, and only
         ' positions marked for export get the flag.

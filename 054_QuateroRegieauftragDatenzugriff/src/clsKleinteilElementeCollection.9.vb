@@ -94,7 +94,7 @@ Partial Public Class clsKleinteilElementeCollection
         End If
     End Sub
 
-    Public ReadOnly Property HKZBestellNrIndex As SortedList(Of String, System.Collections.Generic.List(Of clsBaseProjektRegiePosition))
+    Public ReadOnly Property HKZBestellNrIndex As SortedList(Of String, System.Collections.Generic.List(Of clsBaseProjektRegiePosition)) Implements IProjektRegiePositionCollection.HKZBestellNrIndex
         Get
             Return objHKZBestellNrIndex
         End Get

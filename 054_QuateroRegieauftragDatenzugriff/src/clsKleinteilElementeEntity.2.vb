@@ -74,24 +74,24 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
     ''' type takes the first matching row. A new array is built on every call.
     ''' </summary>
     Private Shared Function Repl() As Object
-        Return New Object()() {New Object() {"AP", AuftragPositionsarten.Primäraufwand},
-                               New Object() {"AV", AuftragPositionsarten.Primäraufwand},
-                               New Object() {"AA", AuftragPositionsarten.Primäraufwand},
-                               New Object() {"LP", AuftragPositionsarten.Lohn},
-                               New Object() {"TR", AuftragPositionsarten.Teilrechnung},
-                               New Object() {"T2", AuftragPositionsarten.Titel2},
-                               New Object() {"T3", AuftragPositionsarten.Titel3},
-                               New Object() {"T4", AuftragPositionsarten.Titel4},
-                               New Object() {"LZ", AuftragPositionsarten.Paket},
-                               New Object() {"TB", AuftragPositionsarten.Detail},
-                               New Object() {"TP", AuftragPositionsarten.Primäraufwand},
-                               New Object() {"ZU", AuftragPositionsarten.Zuschlag},
-                               New Object() {"ZS", AuftragPositionsarten.ZSumme},
-                               New Object() {"SV", AuftragPositionsarten.Sumzsubreport},
-                               New Object() {"GK", AuftragPositionsarten.Heizungslabel},
-                               New Object() {"AW", CType(140, AuftragPositionsarten)},
-                               New Object() {"WV", CType(140, AuftragPositionsarten)},
-                               New Object() {"WA", CType(140, AuftragPositionsarten)}}
+        Return New Object()() {New Object() {"AP", Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Pos},
+                               New Object() {"AV", Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Pos},
+                               New Object() {"AA", Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Pos},
+                               New Object() {"LP", Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_StundenLohn},
+                               New Object() {"TR", Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Z_HStufe1},
+                               New Object() {"T2", Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Z_HStufe2},
+                               New Object() {"T3", Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Z_HStufe3},
+                               New Object() {"T4", Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Z_HStufe4},
+                               New Object() {"LZ", Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Paket},
+                               New Object() {"TB", Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Textbaustein},
+                               New Object() {"TP", Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Pos},
+                               New Object() {"ZU", Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag},
+                               New Object() {"ZS", Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme},
+                               New Object() {"SV", Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Sumzsubreport},
+                               New Object() {"GK", Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Gesamtkalkulation},
+                               New Object() {"AW", CType(140, Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten)},
+                               New Object() {"WV", CType(140, Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten)},
+                               New Object() {"WA", CType(140, Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten)}}
     End Function
 
     Public Property EingabeZeilentyp As Integer
@@ -101,21 +101,21 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
         Set(value As Integer)
             ' The old type is kept so that a change into or out of Teilrechnung, in either
             ' direction, refreshes the structure data.
-            Dim enmAlterZeilentyp As AuftragPositionsarten = Zeilentyp
+            Dim enmAlterZeilentyp As Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten = Zeilentyp
 
-            Zeilentyp = CType(value, AuftragPositionsarten)
+            Zeilentyp = CType(value, Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten)
 
-            If Zeilentyp = AuftragPositionsarten.Teilrechnung Then
+            If Zeilentyp = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Z_HStufe1 Then
                 ' Teilrechnung takes its three short texts from the order defaults, replacing the
                 ' current texts.
                 Text1 = Me.Regieauftrag.ProjektRegieVorgaben.Regie_Kurztext_Teilrechnung(1)
                 Text2 = Me.Regieauftrag.ProjektRegieVorgaben.Regie_Kurztext_Teilrechnung(2)
                 Text3 = Me.Regieauftrag.ProjektRegieVorgaben.Regie_Kurztext_Teilrechnung(3)
-            ElseIf Zeilentyp = AuftragPositionsarten.Zuschlag Then
+            ElseIf Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag Then
                 Einheit = "%"
                 BestellNummer = CStr(Me.Regieauftrag.ProjektRegieVorgaben.Regie_Bestellnummer_Zuschlag())
                 UpdateZuschlagSummeKurztext()
-            ElseIf Zeilentyp = AuftragPositionsarten.ZSumme Then
+            ElseIf Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme Then
                 Einheit = ""
                 BestellNummer = CStr(Me.Regieauftrag.ProjektRegieVorgaben.Regie_Bestellnummer_Zwischensumme())
                 UpdateZuschlagSummeKurztext()
@@ -129,15 +129,15 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
             PropertyChanged("AnzeigeFarbeBrush")
             PropertyChanged("PosEingrenzungVisibility")
 
-            If (enmAlterZeilentyp = AuftragPositionsarten.Teilrechnung OrElse Zeilentyp = AuftragPositionsarten.Teilrechnung) AndAlso ParentPositionCollection IsNot Nothing Then ParentPositionCollection.StrukturdatenAktualisieren()
+            If (enmAlterZeilentyp = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Z_HStufe1 OrElse Zeilentyp = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Z_HStufe1) AndAlso ParentPositionCollection IsNot Nothing Then ParentPositionCollection.StrukturdatenAktualisieren()
         End Set
     End Property
 
-    Public Overrides Property Zeilentyp As AuftragPositionsarten
+    Public Overrides Property Zeilentyp As Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten
         Get
             ' AndAlso binds tighter than OrElse. With no row the code is still looked up, but with
             ' an invalid or detached row the type is always Primäraufwand.
-            If objRow Is Nothing OrElse MyBase.ValidRow() AndAlso Not objRow.RowState = DataRowState.Detached Then
+            If objRow Is Nothing OrElse ValidRow() AndAlso Not objRow.RowState = DataRowState.Detached Then
                 For Each objPart As Array In Repl()
                     ' Option Compare Text makes this match case-insensitive, so "ap" and "AP" are
                     ' the same code. Unknown codes fall through to Primäraufwand.
@@ -147,9 +147,9 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
                 Next
             End If
 
-            Return AuftragPositionsarten.Primäraufwand
+            Return Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Pos
         End Get
-        Set(value As AuftragPositionsarten)
+        Set(value As Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten)
             ' The first matching row wins. Type 140 always writes AW, and Primäraufwand starts
             ' from AP, which the Alternativ and Eventual flags turn into AA or AV.
             For Each objPart In Repl()
@@ -188,7 +188,7 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
                         ' The price per work value is taken only when EK is still 0 and the
                         ' collection uses work values.
                         If EK = 0 AndAlso ParentPositionCollection.UseArbeitswerte Then EK = Me.Regieauftrag.PreisProArbeitswert
-                    ElseIf Zeilentyp = AuftragPositionsarten.Zuschlag OrElse Zeilentyp = AuftragPositionsarten.ZSumme Then
+                    ElseIf Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag OrElse Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme Then
                         Multi = 1
                         MultiZuschlag = 1
                         ' Quantity 0 becomes 1, and both multipliers are forced to 1.
@@ -226,34 +226,34 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
         Return Me.VonPos = Me.BisPos AndAlso Me.BisPos = Zähler
     End Function
 
-    Public ReadOnly Property ZeilentypKalkulation As AuftragPositionsarten
+    Public ReadOnly Property ZeilentypKalkulation As Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten
         Get
             ' Internal order numbers decide the calculation type before Kennziffer does. The tests
             ' run in this order and the first match wins; an internal number that matches none
             ' falls through to the code table.
             If Me.BestellNummer <> "" AndAlso Me.Regieauftrag IsNot Nothing AndAlso Me.Regieauftrag.GetInterneBestellnummern.IsInterneBestellnummer(Me.BestellNummer) Then
-                Dim objBestellnummern As clsInterneBestellnummern = Me.Regieauftrag.GetInterneBestellnummern()
+                Dim objBestellnummern As Quatero.ProjektRegieauftrag.Basis.clsInterneBestellnummern = Me.Regieauftrag.GetInterneBestellnummern()
 
                 If objBestellnummern.IsBestellNummer_Addition(Me.BestellNummer) Then
-                    Return AuftragPositionsarten.KlAppAddition
+                    Return Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_EUR_Zuschlag
                 ElseIf objBestellnummern.IsBestellNummer_Multiplikation(Me.BestellNummer) Then
-                    Return AuftragPositionsarten.KlAppMultiplikation
+                    Return Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag
                 ElseIf objBestellnummern.IsBestellNummer_MultiplikationProz(Me.BestellNummer) Then       'Multiplikation Prozent
-                    Return AuftragPositionsarten.KlAppMultiplikation
+                    Return Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag
                 ElseIf objBestellnummern.IsBestellNummer_MWST(Me.BestellNummer) Then       'Mehrwersteuer
-                    Return AuftragPositionsarten.KlAppMultiplikation
+                    Return Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag
                 ElseIf objBestellnummern.IsBestellNummer_Sicherheitseinbehalt(Me.BestellNummer) Then
-                    Return AuftragPositionsarten.KlAppMultiplikation
+                    Return Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag
                 ElseIf objBestellnummern.IsBestellNummer_SumMWST(Me.BestellNummer) Then
-                    Return AuftragPositionsarten.KlAppZsumme
+                    Return Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme
                 ElseIf objBestellnummern.IsBestellNummer_Zwischensumme(Me.BestellNummer) Then       'Zwischensumme
-                    Return AuftragPositionsarten.KlAppZsumme
+                    Return Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme
                 ElseIf objBestellnummern.IsBestellNummer_ZwischensummeBuchen(Me.BestellNummer) Then       'Zwischensumme zur buchung
-                    Return AuftragPositionsarten.KlAppZsumme
+                    Return Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme
                 ElseIf objBestellnummern.IsBestellNummer_ZwischensummeFürProzent(Me.BestellNummer) Then   'Zwischensumme zur Berechnung Skonto/Rabatt
-                    Return AuftragPositionsarten.KlAppZsumme
+                    Return Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme
                 ElseIf objBestellnummern.IsBestellNummer_ZwischensummeFürSkonto(Me.BestellNummer) Then   'Skontozwischensumme
-                    Return AuftragPositionsarten.KlAppZsumme
+                    Return Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme
                 End If
             End If
 
@@ -264,7 +264,7 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
                 End If
             Next
 
-            Return AuftragPositionsarten.Primäraufwand
+            Return Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Pos
         End Get
     End Property
 
@@ -279,7 +279,7 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
 
     Public ReadOnly Property IstVorgangsPosition As Boolean
         Get
-            Return (Not Me.Zeilentyp = AuftragPositionsarten.PNKopfPos)
+            Return (Not Me.Zeilentyp = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Kopfposition)
         End Get
     End Property
 
@@ -447,9 +447,9 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
 
         ' Lines counted as Primäraufwand by their calculation type. A "$" internal order number is
         ' priced only if it matches one of the tests below.
-        If Me.ZeilentypKalkulation = AuftragPositionsarten.Primäraufwand Then
+        If Me.ZeilentypKalkulation = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Pos Then
             If Me.BestellNummer <> "" AndAlso Left(Me.BestellNummer, 1) = "$" AndAlso Me.Regieauftrag IsNot Nothing AndAlso Me.Regieauftrag.GetInterneBestellnummern.IsInterneBestellnummer(Me.BestellNummer) Then
-                Dim objBestellnummern As clsInterneBestellnummern = Me.Regieauftrag.GetInterneBestellnummern()
+                Dim objBestellnummern As Quatero.ProjektRegieauftrag.Basis.clsInterneBestellnummern = Me.Regieauftrag.GetInterneBestellnummern()
                 If objBestellnummern.IsBestellNummer_Addition(Me.BestellNummer) OrElse objBestellnummern.IsBestellNummer_Multiplikation(Me.BestellNummer) OrElse objBestellnummern.IsBestellNummer_MultiplikationProz(Me.BestellNummer) OrElse objBestellnummern.IsBestellNummer_MWST(Me.BestellNummer) Then
                     Return True
                 ElseIf objBestellnummern.IsBestellNummer_Sicherheitseinbehalt(Me.BestellNummer) = True Then
@@ -464,8 +464,8 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
         Else
             ' Other types are priced unless they are hierarchy, head, package, detail or subtotal
             ' lines.
-            Return (Not Me.IsHierarchiestufe) AndAlso (Me.Zeilentyp <> AuftragPositionsarten.PNKopfPos) AndAlso (Me.Zeilentyp <> AuftragPositionsarten.Paket) AndAlso (Me.Zeilentyp <> AuftragPositionsarten.Sumzsubreport) AndAlso
-                (Me.Zeilentyp <> AuftragPositionsarten.Detail) AndAlso (Me.ZeilentypKalkulation <> AuftragPositionsarten.KlAppZsumme)
+            Return (Not Me.IsHierarchiestufe) AndAlso (Me.Zeilentyp <> Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Kopfposition) AndAlso (Me.Zeilentyp <> Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Paket) AndAlso (Me.Zeilentyp <> Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Sumzsubreport) AndAlso
+                (Me.Zeilentyp <> Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Textbaustein) AndAlso (Me.ZeilentypKalkulation <> Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme)
         End If
     End Function
 
@@ -483,7 +483,7 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
     Public Property DruckEP As Double
         Get
             'Zuschlagsposition liefert den Zuschlagsbetrag
-            If Me.ZeilentypKalkulation = AuftragPositionsarten.KlAppMultiplikation Then
+            If Me.ZeilentypKalkulation = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag Then
                 ' Multiplication-type lines show the computed amount rather than a unit price,
                 ' rounded to 4 places.
                 If Me.ParentPositionCollection IsNot Nothing AndAlso ParentPositionCollection.KalkulationInDruckwaehrung Then
@@ -666,12 +666,12 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
 
 
             ' Surcharge lines are left out of the no-price warning.
-            If Me.IsPositionMitPreis AndAlso Me.Zeilentyp <> AuftragPositionsarten.Zuschlag AndAlso Me.DruckEP = 0 Then Me.Warnungen.Add(New clsPositionFehlerWarnung("Position ohne Preis"))
+            If Me.IsPositionMitPreis AndAlso Me.Zeilentyp <> Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag AndAlso Me.DruckEP = 0 Then Me.Warnungen.Add(New clsPositionFehlerWarnung("Position ohne Preis"))
 
             If Me.AktAnzeigeMenge = 0 And Me.DruckEP <> 0 AndAlso Me.IsPositionMitPreis Then Me.Warnungen.Add(New clsPositionFehlerWarnung("Position mit Einzelpreis aber Menge=0"))
 
             'Eingrenzung wirklich vorhanden?
-            If Me.Zeilentyp = AuftragPositionsarten.Zuschlag OrElse Me.Zeilentyp = AuftragPositionsarten.ZSumme Then
+            If Me.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag OrElse Me.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme Then
                 ' Both range ends must resolve in the collection; a missing one is an error, not a
                 ' warning.
                 If ParentPositionCollection.Item(Me.VonPos) Is Nothing Then
@@ -685,7 +685,7 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
         End If
 
         ' Prüfungen für Heizungslabel
-        If Me.Zeilentyp = AuftragPositionsarten.Heizungslabel Then
+        If Me.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Gesamtkalkulation Then
             ' A Heizungslabel line checks the order's selection; every other line checks its own
             ' label data.
             If Not Me.ParentPositionCollection.Regieauftrag.Heatinglabel.AuswahlOK Then

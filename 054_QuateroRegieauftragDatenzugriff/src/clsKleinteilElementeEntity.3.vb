@@ -20,7 +20,7 @@ Partial Public Class clsKleinteilElementeEntity
             ' Comment-link rows never get a heating label and return Nothing. Any other row gets
             ' one on first access, built from the first HL row whose LaufendeNummer equals Zähler,
             ' or left empty when none matches. Once built it is kept and returned on later reads.
-            If objHeatinglabel Is Nothing AndAlso Me.Zeilentyp <> AuftragPositionsarten.EMMarker_KommentarLink_10 Then
+            If objHeatinglabel Is Nothing AndAlso Me.Zeilentyp <> Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.EMMarker_KommentarLink_10 Then
 
                 If Me.ParentPositionCollection IsNot Nothing AndAlso Me.ParentPositionCollection.PosHLDataTable IsNot Nothing Then
 
@@ -344,6 +344,25 @@ Partial Public Class clsKleinteilElementeEntity
 
     End Sub
 
+    Private _TempMode As Boolean
+
+    ''' <summary>Set when the line is new or changed and waits to be written.</summary>
+    Public Property Dirty As Boolean
+
+    ''' <summary>
+    ''' True while the line has a data row that is neither deleted nor detached from its table.
+    ''' </summary>
+    Public Function ValidRow() As Boolean
+        Return objRow IsNot Nothing AndAlso Not PosAusDataTableGelöscht()
+    End Function
+
+    ''' <summary>
+    ''' True when the line's data row has been deleted from its table or taken out of it.
+    ''' </summary>
+    Public Function PosAusDataTableGelöscht() As Boolean
+        Return objRow IsNot Nothing AndAlso (objRow.RowState = DataRowState.Deleted OrElse objRow.RowState = DataRowState.Detached)
+    End Function
+
     Public Property TempMode As Boolean
         Get
             Return _TempMode
@@ -575,7 +594,7 @@ Partial Public Class clsKleinteilElementeEntity
     Public ReadOnly Property EPReadOnly As Boolean
         Get
             Return (Me.PositionReadOnly OrElse Me.IsHierarchiestufe OrElse Me.IsGesamtkalkulation _
-                    OrElse Me.Zeilentyp = AuftragPositionsarten.Zusammenstellung_itemWorksTyp) OrElse Me.Zeilentyp = AuftragPositionsarten.Einzelposition_0Sort_0
+                    OrElse Me.Zeilentyp = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Zusammenstellung_itemWorksTyp) OrElse Me.Zeilentyp = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Einzelposition_0Sort_0
         End Get
     End Property
 
@@ -592,7 +611,7 @@ Partial Public Class clsKleinteilElementeEntity
 
                 If MyBase.KalkDetails IsNot Nothing Then Return MyBase.KalkDetails.Summe
 
-            ElseIf Me.ZeilentypKalkulation = AuftragPositionsarten.Zusammenstellung_itemWorksTyp OrElse Me.ZeilentypKalkulation = AuftragPositionsarten.Einzelposition_0Sort_0 Then
+            ElseIf Me.ZeilentypKalkulation = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Zusammenstellung_itemWorksTyp OrElse Me.ZeilentypKalkulation = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Einzelposition_0Sort_0 Then
 
                 If MyBase.KalkDetails IsNot Nothing Then Return MyBase.KalkDetails.Summe
 
@@ -635,7 +654,7 @@ Partial Public Class clsKleinteilElementeEntity
             ' For Einzelposition_0Sort_0 lines, Stueck is a percentage of EP, so EP 1000.00 with
             ' Stueck 5 gives 50.00. The VAT closing line uses the order's UST instead. Other lines
             ' multiply plainly: EP 8.50 * Stueck 3 = 25.50.
-            If Me.ZeilentypKalkulation = AuftragPositionsarten.Einzelposition_0Sort_0 Then
+            If Me.ZeilentypKalkulation = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Einzelposition_0Sort_0 Then
                 If Me.IsRechAbschlussPosition_MwSt Then
                     Return UtilDouble.SetNachkomma(EP * Me.Regieauftrag.UST / 100.0#, 2)
                 Else
@@ -665,13 +684,13 @@ Partial Public Class clsKleinteilElementeEntity
             If Me.Alternativ OrElse Me.Eventual OrElse Me.OhneBerechnung OrElse Me.Ignorieren Then
                 Return 0.0#
 
-            ElseIf Me.IsHierarchiestufe OrElse Me.ZeilentypKalkulation = AuftragPositionsarten.Zusammenstellung_itemWorksTyp Then
+            ElseIf Me.IsHierarchiestufe OrElse Me.ZeilentypKalkulation = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Zusammenstellung_itemWorksTyp Then
 
                 ' Stages and Zusammenstellung lines print KalkDetails.Summe as it is, without
                 ' Stueck, and 0 when there are none.
                 If MyBase.KalkDetails IsNot Nothing Then Return MyBase.KalkDetails.Summe
 
-            ElseIf Me.ZeilentypKalkulation = AuftragPositionsarten.Einzelposition_0Sort_0 Then
+            ElseIf Me.ZeilentypKalkulation = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Einzelposition_0Sort_0 Then
 
                 If MyBase.KalkDetails IsNot Nothing Then
                     ' Here the base is KalkDetails.Summe, not EP. The VAT test uses

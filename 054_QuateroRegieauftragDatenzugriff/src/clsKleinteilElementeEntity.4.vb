@@ -157,7 +157,7 @@ Partial Public Class clsKleinteilElementeEntity
             ' The long text is used only if long-text printing is enabled, the text is not
             ' empty and the line is not a surcharge-sum short text. RTF is converted to plain
             ' text first.
-            If Regieauftrag.RegieDaten.Vor_LangtextDrucken = True AndAlso Not LangtextIstLeer() AndAlso Zeilentyp <> AuftragPositionsarten.Zuschlagssummenkurztext Then
+            If Regieauftrag.RegieDaten.Vor_LangtextDrucken = True AndAlso Not LangtextIstLeer() AndAlso Zeilentyp <> Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme Then
                 Return Datentypen.UtilString.RTF2ASCII(Langtext)
             Else
                 ' The three short texts are always joined with single spaces, so empty parts
@@ -676,7 +676,7 @@ Partial Public Class clsKleinteilElementeEntity
                 ' Surcharge lines take their purchase price from the calculation details,
                 ' never from the stored value. A value written through the setter is stored,
                 ' but these lines do not read it back. Hierarchy levels always read 0.
-                If Me.ZeilentypKalkulation = AuftragPositionsarten.Zuschlagspositionen OrElse Me.ZeilentypKalkulation = AuftragPositionsarten.Zuschlagssummenkurztext Then
+                If Me.ZeilentypKalkulation = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag OrElse Me.ZeilentypKalkulation = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme Then
                     If KalkDetails IsNot Nothing Then
                         Return KalkDetails.Summe
                     Else
@@ -1047,7 +1047,7 @@ Partial Public Class clsKleinteilElementeEntity
             ' A work-value line given a quantity without a purchase price takes the price per
             ' work value from the Regieauftrag, which must then be set. Both multipliers
             ' become 1.
-            If value <> 0 AndAlso Zeilentyp = enuKopftextpos.Arbeitswert AndAlso EK = 0 Then
+            If value <> 0 AndAlso Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Arbeitswert AndAlso EK = 0 Then
                 'Bei Positionen über Kennziffer gibt es hier automatisch eine Änderung innerhalb der eigenen Properties, sodass der Arbeitswert hier anzupassen ist.
                 EK = Me.Regieauftrag.PreisProArbeitswert
                 Multi = 1
@@ -1105,7 +1105,7 @@ Partial Public Class clsKleinteilElementeEntity
             If Rabatt = 0 Then
                 Return LohnEP
             Else
-                If Zeilentyp = AuftragPositionsarten.Arbeitswert Then
+                If Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Arbeitswert Then
                     Return SetNachkomma(EK * Multi, 2)
                 Else
                     Return SetNachkomma(Lohnminuten * PreisProLohnMinute, 4)
@@ -1117,7 +1117,7 @@ Partial Public Class clsKleinteilElementeEntity
     End Function
     Public Property LohnEK As Double
         Get
-            If Kennziffer = "LP" OrElse Zeilentyp = enuKopftextpos.Arbeitswert Then
+            If Kennziffer = "LP" OrElse Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Arbeitswert Then
                 Return EK
             Else
                 Return 0
@@ -1136,7 +1136,7 @@ Partial Public Class clsKleinteilElementeEntity
         Get
             ' Hierarchy levels and surcharge-sum texts take labour from the calculation
             ' details, and 0 without them.
-            If IsHierarchiestufe OrElse Zeilentyp = AuftragPositionsarten.Zuschlagssummenkurztext Then
+            If IsHierarchiestufe OrElse Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme Then
                 If KalkDetails IsNot Nothing Then
                     Return KalkDetails.Lohn
                 Else
@@ -1145,7 +1145,7 @@ Partial Public Class clsKleinteilElementeEntity
             Else
                 ' Lines with Kennziffer "LP" and work-value lines count their whole printed
                 ' price as labour.
-                If Kennziffer = "LP" OrElse Zeilentyp = enuKopftextpos.Arbeitswert Then
+                If Kennziffer = "LP" OrElse Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Arbeitswert Then
                     Return DruckEP
                 Else
                     ' Other lines count as labour only for their Para35 share, and only when
@@ -1160,7 +1160,7 @@ Partial Public Class clsKleinteilElementeEntity
             Return 0
         End Get
         Set(value As Double)
-            If Kennziffer = "LP" OrElse Zeilentyp = enuKopftextpos.Arbeitswert Then
+            If Kennziffer = "LP" OrElse Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Arbeitswert Then
                 DruckEP = value
                 PropertyChanged("LohnEK")
             End If
@@ -1187,7 +1187,7 @@ Partial Public Class clsKleinteilElementeEntity
     End Property
 
     Public Sub RefreshVonBisCollections()
-        If Zeilentyp = AuftragPositionsarten.Zuschlagssummenkurztext OrElse Zeilentyp = AuftragPositionsarten.Zuschlagspositionen Then
+        If Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme OrElse Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag Then
             If objVonPositionCollection IsNot Nothing Then
                 objVonPositionCollection.Clear()
             End If
@@ -1200,8 +1200,8 @@ Partial Public Class clsKleinteilElementeEntity
 
     Public ReadOnly Property VonPositionCollection As ObservableCollection(Of clsKleinteilElementeEntity)
         Get
-            If Zeilentyp = AuftragPositionsarten.Zuschlagssummenkurztext _
-                OrElse Zeilentyp = AuftragPositionsarten.Zuschlagspositionen Then
+            If Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme _
+                OrElse Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag Then
                 If objVonPositionCollection Is Nothing Then
                     objVonPositionCollection = New ObservableCollection(Of clsKleinteilElementeEntity)
                 End If
@@ -1251,7 +1251,7 @@ Partial Public Class clsKleinteilElementeEntity
     End Property
     Public ReadOnly Property BisPositionCollection As ObservableCollection(Of clsKleinteilElementeEntity)
         Get
-            If Zeilentyp = AuftragPositionsarten.Zuschlagssummenkurztext OrElse Zeilentyp = AuftragPositionsarten.Zuschlagspositionen Then
+            If Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme OrElse Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag Then
                 ' This list is built only while the field is Nothing. Clearing it in
                 ' RefreshVonBisCollections leaves it empty until InitEingrenzungsCollections
                 ' resets it.
@@ -1305,7 +1305,7 @@ Partial Public Class clsKleinteilElementeEntity
 
     Public ReadOnly Property PosEingrenzungVisibility() As Visibility
         Get
-            If Zeilentyp = AuftragPositionsarten.Zuschlagspositionen OrElse Zeilentyp = AuftragPositionsarten.Zuschlagssummenkurztext Then
+            If Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag OrElse Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme Then
                 Return Visibility.Visible
             Else
                 Return Visibility.Collapsed

@@ -61,7 +61,7 @@ Partial Public Class clsKleinteilElementeEntity
             ' Only discount and surcharge rows have a range; every other row type returns Nothing.
             ' A Mareon surcharge refers to itself. The cached base value is looked up again by
             ' Zähler whenever its LfdZaehler no longer equals VonPos.
-            If (Zeilentyp = AuftragPositionsarten.Zuschlagsposition_Rabatt Or Zeilentyp = AuftragPositionsarten.Zuschlagsposition_Zuschlag) Then
+            If (Zeilentyp = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Rabatt Or Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag) Then
                 If IsMareonZuschlag() Then Return Me
 
                 ' VonPos 0 is accepted here, while BisPosition needs BisPos above 0.
@@ -111,7 +111,7 @@ Partial Public Class clsKleinteilElementeEntity
     ' Delegate
     Public Overrides Property BisPosition As clsBaseProjektRegiePosition
         Get
-            If (Zeilentyp = AuftragPositionsarten.Zuschlagsposition_Rabatt Or Zeilentyp = AuftragPositionsarten.Zuschlagsposition_Zuschlag) Then
+            If (Zeilentyp = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Rabatt Or Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag) Then
                 If IsMareonZuschlag() Then
                     Return Me
                 End If
@@ -224,7 +224,7 @@ Partial Public Class clsKleinteilElementeEntity
         End Set
     End Property
 
-    Public Overrides Property MWSTID() As Byte Implements IEvrovanEingabeschemaToModel.MWSTID
+    Public Overrides Property MWSTID() As Byte
         Set(ByVal value As Byte)
             Me.Mwst = value.ToString
             MyBase.MWSTID = value
@@ -491,7 +491,7 @@ Partial Public Class clsKleinteilElementeEntity
     Public Property MaterialVK() As Double
         Get
 
-            If Me.IsHierarchiestufe OrElse Zeilentyp = AuftragPositionsarten.Hierarchiestufe Then
+            If Me.IsHierarchiestufe OrElse Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Titel Then
                 If Not KalkDetails Is Nothing Then
                     Return KalkDetails.Material
                 Else
@@ -517,7 +517,7 @@ Partial Public Class clsKleinteilElementeEntity
         Set(value As Double)
             ' Discount rows ignore the value. Other rows store it as DruckEP without the §35
             ' deduction, so after setting 100 with share 0.2 the getter reads 80.
-            If Zeilentyp = AuftragPositionsarten.Zuschlagsposition_Rabatt Then Return
+            If Zeilentyp = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Rabatt Then Return
 
             DruckEP = value
             PropertyChanged("MaterialVK")
@@ -910,7 +910,7 @@ Partial Public Class clsKleinteilElementeEntity
     End Sub
 
     ' Methoden
-    Public Sub SaveChanges(ByVal UseAdapter As KleinteilElementeTableAdapter)
+    Public Overloads Sub SaveChanges(ByVal UseAdapter As KleinteilElementeTableAdapter)
         ' An unchanged row is not sent to the database. File links and the heating label are saved
         ' even without a bound row.
         If Not Row Is Nothing Then

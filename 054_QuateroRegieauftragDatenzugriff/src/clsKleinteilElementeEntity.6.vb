@@ -91,43 +91,43 @@ Partial Public Class clsKleinteilElementeEntity
     ''' non-null argument.
     ''' </summary>
     Public Function HierarchieHöher(ByVal HöherAls As clsKleinteilElementeEntity)
-        Return evrovanProjektauftrag.HierarchieHöher(CInt(Zeilentyp), CInt(HöherAls.Zeilentyp))
+        Return Quatero.Basis.evrovanProjektauftrag.HierarchieHöher(CInt(Zeilentyp), CInt(HöherAls.Zeilentyp))
     End Function
 
-    Public Function HierarchieHöher(ByVal HöherAls As AuftragPositionsarten)
-        Return evrovanProjektauftrag.HierarchieHöher(CInt(Zeilentyp), CInt(HöherAls))
+    Public Function HierarchieHöher(ByVal HöherAls As Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten)
+        Return Quatero.Basis.evrovanProjektauftrag.HierarchieHöher(CInt(Zeilentyp), CInt(HöherAls))
     End Function
 
     Public Function HierarchieHöherGleich(ByVal HöherAls As clsKleinteilElementeEntity)
-        Return evrovanProjektauftrag.HierarchieHöherGleich(CInt(Zeilentyp), CInt(HöherAls.Zeilentyp))
+        Return Quatero.Basis.evrovanProjektauftrag.HierarchieHöherGleich(CInt(Zeilentyp), CInt(HöherAls.Zeilentyp))
     End Function
 
-    Public Function HierarchieHöherGleich(ByVal HöherAls As AuftragPositionsarten)
-        Return evrovanProjektauftrag.HierarchieHöherGleich(CInt(Zeilentyp), CInt(HöherAls))
+    Public Function HierarchieHöherGleich(ByVal HöherAls As Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten)
+        Return Quatero.Basis.evrovanProjektauftrag.HierarchieHöherGleich(CInt(Zeilentyp), CInt(HöherAls))
     End Function
 
     Public Function HierarchieKleiner(ByVal KleinerAls As clsKleinteilElementeEntity)
-        Return evrovanProjektauftrag.HierarchieKleiner(CInt(Zeilentyp), CInt(KleinerAls.Zeilentyp))
+        Return Quatero.Basis.evrovanProjektauftrag.HierarchieKleiner(CInt(Zeilentyp), CInt(KleinerAls.Zeilentyp))
     End Function
 
-    Public Function HierarchieKleiner(ByVal KleinerAls As AuftragPositionsarten)
-        Return evrovanProjektauftrag.HierarchieKleiner(CInt(Zeilentyp), CInt(KleinerAls))
+    Public Function HierarchieKleiner(ByVal KleinerAls As Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten)
+        Return Quatero.Basis.evrovanProjektauftrag.HierarchieKleiner(CInt(Zeilentyp), CInt(KleinerAls))
     End Function
 
     Public Function HierarchieKleinerGleich(ByVal KleinerAls As clsKleinteilElementeEntity)
-        Return evrovanProjektauftrag.HierarchieKleinerGleich(CInt(Zeilentyp), CInt(KleinerAls.Zeilentyp))
+        Return Quatero.Basis.evrovanProjektauftrag.HierarchieKleinerGleich(CInt(Zeilentyp), CInt(KleinerAls.Zeilentyp))
     End Function
 
-    Public Function HierarchieKleinerGleich(ByVal KleinerAls As AuftragPositionsarten)
-        Return evrovanProjektauftrag.HierarchieKleinerGleich(CInt(Zeilentyp), CInt(KleinerAls))
+    Public Function HierarchieKleinerGleich(ByVal KleinerAls As Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten)
+        Return Quatero.Basis.evrovanProjektauftrag.HierarchieKleinerGleich(CInt(Zeilentyp), CInt(KleinerAls))
     End Function
 
     Public Function HierarchieGleich(ByVal Gleich As clsKleinteilElementeEntity)
-        Return evrovanProjektauftrag.HierarchieGleich(CInt(Zeilentyp), CInt(Gleich.Zeilentyp))
+        Return Quatero.Basis.evrovanProjektauftrag.HierarchieGleich(CInt(Zeilentyp), CInt(Gleich.Zeilentyp))
     End Function
 
-    Public Function HierarchieGleich(ByVal Gleich As AuftragPositionsarten)
-        Return evrovanProjektauftrag.HierarchieGleich(CInt(Zeilentyp), CInt(Gleich))
+    Public Function HierarchieGleich(ByVal Gleich As Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten)
+        Return Quatero.Basis.evrovanProjektauftrag.HierarchieGleich(CInt(Zeilentyp), CInt(Gleich))
     End Function
 
     Overrides Sub ReadFromArtikelSuche(ByVal objSource As Suche)
@@ -140,7 +140,7 @@ Partial Public Class clsKleinteilElementeEntity
         ReadFromArtikel(objSource, Dateilinks, KurzTextÜbernehmen, LohnminutenÜbernehmen)
     End Sub
 
-    Public Sub ReadFromArtikel(ByVal objSource As ArtikelSuchSatz, ByVal Dateilinks As Microsoft.VisualBasic.Collection, ByVal KurzTextÜbernehmen As Boolean, ByVal LohnminutenÜbernehmen As Boolean)
+    Public Overloads Sub ReadFromArtikel(ByVal objSource As ArtikelSuchSatz, ByVal Dateilinks As Microsoft.VisualBasic.Collection, ByVal KurzTextÜbernehmen As Boolean, ByVal LohnminutenÜbernehmen As Boolean)
         Dim ListenVK As Double
 
         Kennziffer = objSource.Regie_PositionsKennung
@@ -257,12 +257,12 @@ Partial Public Class clsKleinteilElementeEntity
 
             ' Only internal order numbers change the row type. Every other article keeps the
             ' type given at construction.
-            If .Kennung = AuftragPositionsarten.InterneBestellnummer Then
+            If .Kennung = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.InterneBestellnummer Then
                 Zeilentyp = .Kennung
             End If
 
             ' Provision is only ever set to True here, never reset.
-            If Zeilentyp = AuftragPositionsarten.Provision Then Provision = True
+            If Zeilentyp = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Provision Then Provision = True
 
         End With
 
@@ -386,12 +386,12 @@ Partial Public Class clsKleinteilElementeEntity
 #Region "Konstruktoren und Constructions"
 
     Public Sub New(ByVal P As clsKleinteilElementeCollection, _
-                   ByVal Zeilentyp As AuftragPositionsarten)
+                   ByVal Zeilentyp As Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten)
         Me.New(P, Zeilentyp, False)
     End Sub
 
     Public Sub New(ByVal P As clsKleinteilElementeCollection, _
-                            ByVal Zeilentyp As AuftragPositionsarten, _
+                            ByVal Zeilentyp As Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten, _
                             ByVal CreateDataRow As Boolean)
         Dim LNR As Integer
         ' This local shadows the Zähler property, so Me.Zähler is needed for the assignment.

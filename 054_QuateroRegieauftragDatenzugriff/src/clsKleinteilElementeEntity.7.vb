@@ -9,8 +9,8 @@ Partial Public Class clsKleinteilElementeEntity
   Public Sub ZwischensummeBerechnen(DruckwerteKalkulieren As Boolean)
     ' AndAlso binds tighter than OrElse, so the condition reads (VonPosition and BisPosition
     ' both set) or IsRechAbschlussPosition.
-    If (Me.ZeilentypKalkulation = AuftragPositionsarten.Hauptsumme _
-   OrElse Me.ZeilentypKalkulation = AuftragPositionsarten.Untersumme) _
+    If (Me.ZeilentypKalkulation = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_GesamtSumme _
+   OrElse Me.ZeilentypKalkulation = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme) _
    AndAlso (Not Me.VonPosition Is Nothing AndAlso Not Me.BisPosition Is Nothing _
             OrElse Me.IsRechAbschlussPosition) Then
 
@@ -22,7 +22,7 @@ Partial Public Class clsKleinteilElementeEntity
         ' position directly before this one.
         PosVon = Me.ParentPositionCollection.ElementAt(1)
         PosBis = Me.ParentPositionCollection.ElementAt(Me.ParentPositionCollection.IndexOf(Me) - 1)
-        If Me.ZeilentypKalkulation = AuftragPositionsarten.Hauptsumme Then
+        If Me.ZeilentypKalkulation = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_GesamtSumme Then
           If Me.Regieauftrag.GetInterneBestellnummern.IsBestellNummer_MWST(Me.BestellNummer) Then
             'es wird nicht die Summe der abgerechneten Positionen, sondern die des auszugebenden Rech.Abschlusses ermittelt
             Me.ParentPositionCollection.Gesamtkalkulation.ManuellerRechAbschluss_MWSTAusgabe = Me
@@ -60,13 +60,13 @@ Partial Public Class clsKleinteilElementeEntity
               For iMWSTID = 1 To Me.Regieauftrag.ProjektRegieVorgaben.MaxMWSTID
                 If PosVon.KalkDetailsPaketAnfangPos_NachMWST(iMWSTID) IsNot Nothing Then
                   If Me.KalkDetails_NachMWST(iMWSTID) Is Nothing Then
-                    Me.KalkDetails_NachMWST(iMWSTID) = New clsKalkulationDetails(Me)
+                    Me.KalkDetails_NachMWST(iMWSTID) = New clsKalkulationDetails(0, Me)
                     Me.KalkDetails_NachMWST(iMWSTID).MWSTID = iMWSTID
                   End If
 
                   ' Hauptsumme rows use Menge as a percentage: Lohn 1000 with Menge 19 adds 190.
                   ' Other rows multiply, so Lohn 50 with Menge 3 adds 150.
-                  If PosVon.ZeilentypKalkulation = AuftragPositionsarten.Hauptsumme Then
+                  If PosVon.ZeilentypKalkulation = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_GesamtSumme Then
                     Me.KalkDetails_NachMWST(iMWSTID).LohnZuschlag += PosVon.KalkDetailsPaketAnfangPos_NachMWST(iMWSTID).Lohn _
                               * PosVon.Menge / 100
                     Me.KalkDetails_NachMWST(iMWSTID).MaterialZuschlag += PosVon.KalkDetailsPaketAnfangPos_NachMWST(iMWSTID).Material _
@@ -97,7 +97,7 @@ Partial Public Class clsKleinteilElementeEntity
 
             Else
 
-              If PosVon.ZeilentypKalkulation = AuftragPositionsarten.Hauptsumme Then
+              If PosVon.ZeilentypKalkulation = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_GesamtSumme Then
                 ' A final invoice VAT row uses the order's UST percentage instead of Menge:
                 ' LohnEP 1000 with UST 19 adds 190.
                 If PosVon.IsRechAbschlussPosition_MwSt Then
@@ -122,18 +122,18 @@ Partial Public Class clsKleinteilElementeEntity
               For iMWSTID = 1 To Me.Regieauftrag.ProjektRegieVorgaben.MaxMWSTID
                 If PosVon.KalkDetails_NachMWST(iMWSTID) IsNot Nothing Then
                   If Me.KalkDetails_NachMWST(iMWSTID) Is Nothing Then
-                    Me.KalkDetails_NachMWST(iMWSTID) = New clsKalkulationDetails(Me)
+                    Me.KalkDetails_NachMWST(iMWSTID) = New clsKalkulationDetails(0, Me)
                     Me.KalkDetails_NachMWST(iMWSTID).MWSTID = iMWSTID
                   End If
                   ' Here the per-rate share multiplies by the value from GetMWSTSatz as
                   ' returned, with no division by 100.
-                  If PosVon.ZeilentypKalkulation = AuftragPositionsarten.Hauptsumme _
+                  If PosVon.ZeilentypKalkulation = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_GesamtSumme _
                                    AndAlso PosVon.IsRechAbschlussPosition_MwSt Then
                     Me.KalkDetails_NachMWST(iMWSTID).LohnZuschlag += PosVon.KalkDetails_NachMWST(iMWSTID).LohnZuschlag _
                                     * Me.Regieauftrag.GetMWSTSatz(iMWSTID)
                     Me.KalkDetails_NachMWST(iMWSTID).MaterialZuschlag += PosVon.KalkDetails_NachMWST(iMWSTID).MaterialZuschlag _
                                    * Me.Regieauftrag.GetMWSTSatz(iMWSTID)
-                  ElseIf PosVon.ZeilentypKalkulation = AuftragPositionsarten.Hauptsumme Then
+                  ElseIf PosVon.ZeilentypKalkulation = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_GesamtSumme Then
                     Me.KalkDetails_NachMWST(iMWSTID).LohnZuschlag += PosVon.LohnEP _
                                   * PosVon.Menge / 100
                     Me.KalkDetails_NachMWST(iMWSTID).MaterialZuschlag += PosVon.MaterialVK _
@@ -269,7 +269,7 @@ Partial Public Class clsKleinteilElementeEntity
               ' The factor scales the child's totals: AktAnzeigeMenge 5 gives 5, a Hauptsumme
               ' with 19 gives 0.19, and a hierarchy level uses 1 because its totals already
               ' include quantities.
-              If PosErsteUP.ZeilentypKalkulation = AuftragPositionsarten.Hauptsumme Then
+              If PosErsteUP.ZeilentypKalkulation = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_GesamtSumme Then
                 Faktor = PosErsteUP.AktAnzeigeMenge / 100
               ElseIf PosErsteUP.IsHierarchiestufe Then
                 Faktor = 1
@@ -280,40 +280,40 @@ Partial Public Class clsKleinteilElementeEntity
               ' Alternative and optional children go only into slot 0 and the per-rate
               ' alternative or optional details, never into the main totals.
               If PosErsteUP.Alternativ Then
-                Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(Me.KalkDetailsAlternativ(0), PosErsteUP.KalkDetails * Faktor, Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Menge, True, False, True, True, True)
+                Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(Me.KalkDetailsAlternativ(0), PosErsteUP.KalkDetails * Faktor, Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren, True, False, True, True, True)
                 If PosErsteUP.IsHierarchiestufe Then
                   For iMWSTID = 1 To Me.Regieauftrag.ProjektRegieVorgaben.MaxMWSTID
                     If PosErsteUP.KalkDetailsAlternativ_NachMWST(iMWSTID) IsNot Nothing Then
                       If Me.KalkDetailsAlternativ_NachMWST(iMWSTID) Is Nothing Then _
-                        Me.KalkDetailsAlternativ_NachMWST(iMWSTID) = New clsKalkulationDetails(Me)
+                        Me.KalkDetailsAlternativ_NachMWST(iMWSTID) = New clsKalkulationDetails(0, Me)
                       Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(Me.KalkDetailsAlternativ_NachMWST(iMWSTID), _
-                        PosErsteUP.KalkDetails_NachMWST(iMWSTID) * Faktor, Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Menge, True, False, True, True, True)
+                        PosErsteUP.KalkDetails_NachMWST(iMWSTID) * Faktor, Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren, True, False, True, True, True)
                     End If
                   Next
                 Else
                   If Me.KalkDetailsAlternativ_NachMWST(PosErsteUP.MWSTID) Is Nothing Then
-                    Me.KalkDetailsAlternativ_NachMWST(PosErsteUP.MWSTID) = New clsKalkulationDetails(Me)
+                    Me.KalkDetailsAlternativ_NachMWST(PosErsteUP.MWSTID) = New clsKalkulationDetails(0, Me)
                   End If
                   Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(Me.KalkDetailsAlternativ_NachMWST(PosErsteUP.MWSTID), _
-          PosErsteUP.KalkDetails_NachMWST(PosErsteUP.MWSTID) * Faktor, Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Menge, True, False, True, True, True)
+          PosErsteUP.KalkDetails_NachMWST(PosErsteUP.MWSTID) * Faktor, Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren, True, False, True, True, True)
                 End If
               ElseIf PosErsteUP.Eventual Then
-                Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(Me.KalkDetailsEventual(0), PosErsteUP.KalkDetails * Faktor, Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Menge, True, False, True, True, True)
+                Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(Me.KalkDetailsEventual(0), PosErsteUP.KalkDetails * Faktor, Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren, True, False, True, True, True)
                 If PosErsteUP.IsHierarchiestufe Then
                   For iMWSTID = 1 To Me.Regieauftrag.ProjektRegieVorgaben.MaxMWSTID
                     If PosErsteUP.KalkDetailsEventual_NachMWST(iMWSTID) IsNot Nothing Then
                       If Me.KalkDetailsEventual_NachMWST(iMWSTID) Is Nothing Then _
-                        Me.KalkDetailsEventual_NachMWST(iMWSTID) = New clsKalkulationDetails(Me)
+                        Me.KalkDetailsEventual_NachMWST(iMWSTID) = New clsKalkulationDetails(0, Me)
                       Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(Me.KalkDetailsEventual_NachMWST(iMWSTID), _
-                        PosErsteUP.KalkDetails_NachMWST(iMWSTID) * Faktor, Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Menge, True, False, True, True, True)
+                        PosErsteUP.KalkDetails_NachMWST(iMWSTID) * Faktor, Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren, True, False, True, True, True)
                     End If
                   Next
                 Else
                   If Me.KalkDetailsEventual_NachMWST(PosErsteUP.MWSTID) Is Nothing Then
-                    Me.KalkDetailsEventual_NachMWST(PosErsteUP.MWSTID) = New clsKalkulationDetails(Me)
+                    Me.KalkDetailsEventual_NachMWST(PosErsteUP.MWSTID) = New clsKalkulationDetails(0, Me)
                   End If
                   Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(Me.KalkDetailsEventual_NachMWST(PosErsteUP.MWSTID), _
-          PosErsteUP.KalkDetails_NachMWST(PosErsteUP.MWSTID) * Faktor, Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Menge, True, False, True, True, True)
+          PosErsteUP.KalkDetails_NachMWST(PosErsteUP.MWSTID) * Faktor, Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren, True, False, True, True, True)
                 End If
               ElseIf PosErsteUP.OhneBerechnung AndAlso PosErsteUP.IsPaketAnfang Then
                 'die Werte werden positiv übertragen (damit alles nachkalkuliert wird)
@@ -332,11 +332,11 @@ Partial Public Class clsKleinteilElementeEntity
                 Kalk.FremdAufschlag = -Kalk.FremdEK
                 Kalk.FremdZuschlag = 0
                 Kalk.FremdAbschlag = 0
-                Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(Me.KalkDetails, Kalk, Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Menge, True, False, True, True, True)
+                Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(Me.KalkDetails, Kalk, Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren, True, False, True, True, True)
               Else
                 ' Hauptsumme rows carrying the VAT order number are left out of the hierarchy
                 ' total.
-                If PosErsteUP.ZeilentypKalkulation = AuftragPositionsarten.Hauptsumme AndAlso _
+                If PosErsteUP.ZeilentypKalkulation = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_GesamtSumme AndAlso _
                         PosErsteUP.Regieauftrag.GetInterneBestellnummern.IsBestellNummer_MWST(PosErsteUP.BestellNummer) Then
                   'Zwischensumme
                 Else
@@ -344,19 +344,19 @@ Partial Public Class clsKleinteilElementeEntity
                   ' Hierarchy and sum children pass on all rate shares, package starts their
                   ' package-start shares, and plain positions only the share of their own
                   ' MWSTID. The branch test uses Zeilentyp, not ZeilentypKalkulation.
-                  Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(Me.KalkDetails, PosErsteUP.KalkDetails * Faktor, Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Menge, True, False, True, True, True)
+                  Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(Me.KalkDetails, PosErsteUP.KalkDetails * Faktor, Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren, True, False, True, True, True)
 
                   'Kalkulationsdetails für jeden MWST-Satz übertragen
-                  If PosErsteUP.IsHierarchiestufe OrElse PosErsteUP.Zeilentyp = AuftragPositionsarten.Hauptsumme OrElse PosErsteUP.Zeilentyp = AuftragPositionsarten.Untersumme Then
+                  If PosErsteUP.IsHierarchiestufe OrElse PosErsteUP.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_GesamtSumme OrElse PosErsteUP.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme Then
                     '-> Summen zusammen neu ermitteln, da zusätzlich Brutto-Positionen ausgewiesen werden
                     For iMWSTID = 1 To Me.Regieauftrag.ProjektRegieVorgaben.MaxMWSTID
                       If PosErsteUP.KalkDetails_NachMWST(iMWSTID) IsNot Nothing Then
                         If Me.KalkDetails_NachMWST(iMWSTID) Is Nothing Then
-                          Me.KalkDetails_NachMWST(iMWSTID) = New clsKalkulationDetails(Me)
+                          Me.KalkDetails_NachMWST(iMWSTID) = New clsKalkulationDetails(0, Me)
                           Me.KalkDetails_NachMWST(iMWSTID).MWSTID = CByte(iMWSTID)
                         End If
 
-                        Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(Me.KalkDetails_NachMWST(iMWSTID), PosErsteUP.KalkDetails_NachMWST(iMWSTID) * Faktor, Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Menge, True, False, True, True, True)
+                        Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(Me.KalkDetails_NachMWST(iMWSTID), PosErsteUP.KalkDetails_NachMWST(iMWSTID) * Faktor, Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren, True, False, True, True, True)
                       End If
                     Next
                   ElseIf PosErsteUP.IsPaketAnfang Then
@@ -364,21 +364,21 @@ Partial Public Class clsKleinteilElementeEntity
                     For iMWSTID = 1 To Me.Regieauftrag.ProjektRegieVorgaben.MaxMWSTID
                       If PosErsteUP.KalkDetailsPaketAnfangPos_NachMWST(CByte(iMWSTID)) IsNot Nothing Then
                         If Me.KalkDetails_NachMWST(iMWSTID) Is Nothing Then
-                          Me.KalkDetails_NachMWST(iMWSTID) = New clsKalkulationDetails(Me)
+                          Me.KalkDetails_NachMWST(iMWSTID) = New clsKalkulationDetails(0, Me)
                           Me.KalkDetails_NachMWST(iMWSTID).MWSTID = CByte(iMWSTID)
                         End If
 
-                        Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(Me.KalkDetails_NachMWST(iMWSTID), PosErsteUP.KalkDetailsPaketAnfangPos_NachMWST(CByte(iMWSTID)) * Faktor, Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Menge, True, False, True, True, True)
+                        Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(Me.KalkDetails_NachMWST(iMWSTID), PosErsteUP.KalkDetailsPaketAnfangPos_NachMWST(CByte(iMWSTID)) * Faktor, Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren, True, False, True, True, True)
                       End If
                     Next
                   Else
                     If Me.KalkDetails_NachMWST(PosErsteUP.MWSTID) Is Nothing Then
-                      Me.KalkDetails_NachMWST(PosErsteUP.MWSTID) = New clsKalkulationDetails(Me)
+                      Me.KalkDetails_NachMWST(PosErsteUP.MWSTID) = New clsKalkulationDetails(0, Me)
                       Me.KalkDetails_NachMWST(PosErsteUP.MWSTID).MWSTID = PosErsteUP.MWSTID
                     End If
                     Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(Me.KalkDetails_NachMWST(PosErsteUP.MWSTID), _
                                                 PosErsteUP.KalkDetails_NachMWST(PosErsteUP.MWSTID) * Faktor, _
-                                                Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Menge, True, False, True, True, True)
+                                                Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren, True, False, True, True, True)
                   End If
                 End If
               End If
@@ -396,7 +396,7 @@ Partial Public Class clsKleinteilElementeEntity
       ElseIf Me.IsPaketAnfang Then
         'kleine Hierarchiestufe ab Paket ansteuern
         Me.PaketKalkulieren(False, False)
-      ElseIf Me.ZeilentypKalkulation = AuftragPositionsarten.Hauptsumme OrElse Me.ZeilentypKalkulation = AuftragPositionsarten.Untersumme Then
+      ElseIf Me.ZeilentypKalkulation = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_GesamtSumme OrElse Me.ZeilentypKalkulation = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme Then
         Me.ZwischensummeBerechnen(False)
       Else
 
@@ -404,7 +404,7 @@ Partial Public Class clsKleinteilElementeEntity
         ' details of the position's own MWSTID.
         Me.PositionKalkulieren(Me, Me.KalkDetails, False, False, Nothing)
         If Me.KalkDetails_NachMWST(Me.MWSTID) Is Nothing Then
-          Me.KalkDetails_NachMWST(Me.MWSTID) = New clsKalkulationDetails(Me)
+          Me.KalkDetails_NachMWST(Me.MWSTID) = New clsKalkulationDetails(0, Me)
         End If
 
         Me.PositionKalkulieren(Me, Me.KalkDetails_NachMWST(Me.MWSTID), False, False, Nothing)

@@ -20,7 +20,7 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
     ''' only a line whose TerminLfdNr matches is totalled, into the collection's model. Other lines
     ''' return their details untouched.
     ''' </summary>
-    Public Function PositionKalkulieren(PosEingrenzung As clsPositionenEingrenzung) As ProjektRegieauftrag.Basis.clsKalkulationDetails
+    Public Overloads Function PositionKalkulieren(PosEingrenzung As clsPositionenEingrenzung) As ProjektRegieauftrag.Basis.clsKalkulationDetails
         Dim P As clsKleinteilElementeEntity
         Dim Faktor As Double
         If PosEingrenzung Is Nothing OrElse PosEingrenzung.Termin Is Nothing Then
@@ -54,7 +54,7 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
                             ' A percentage line scales by its quantity as a percent, e.g. quantity
                             ' 15 gives 0.15. The VAT closing line uses the order's UST instead,
                             ' e.g. 19 gives 0.19. Other lines use their plain quantity.
-                            If P.ZeilentypKalkulation = AuftragPositionsarten.Prozentsumme Then
+                            If P.ZeilentypKalkulation = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag Then
                                 If P.IsRechAbschlussPosition_SummeMwSt() Then
                                     Faktor = P.Regieauftrag.UST / 100
                                 Else
@@ -78,7 +78,7 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
                 Loop
             ElseIf IsPaketAnfang Then
                 PaketKalkulieren(False, False)
-            ElseIf Zeilentyp = AuftragPositionsarten.Zwischensumme OrElse Zeilentyp = AuftragPositionsarten.Prozentsumme Then
+            ElseIf Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme OrElse Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag Then
                 ZwischensummeBerechnen(False)
             Else
                 PositionKalkulieren(Me, KalkDetails, False, False, PosEingrenzung)
@@ -89,17 +89,17 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
         Else
             If TerminLfdNr = PosEingrenzung.Termin.LfdNr Then
                 If ParentPositionCollection.ParentPositionenModel.KalkDetails Is Nothing Then
-                    ParentPositionCollection.ParentPositionenModel.KalkDetails = New clsKalkulationDetails(Me)
+                    ParentPositionCollection.ParentPositionenModel.KalkDetails = New clsKalkulationDetails(0, Me)
                 Else
                     ParentPositionCollection.ParentPositionenModel.KalkDetails.Init(True, False, False)
                 End If
                 If ParentPositionCollection.ParentPositionenModel.KalkDetailsAlternativ Is Nothing Then
-                    ParentPositionCollection.ParentPositionenModel.KalkDetailsAlternativ = New clsKalkulationDetails(Me)
+                    ParentPositionCollection.ParentPositionenModel.KalkDetailsAlternativ = New clsKalkulationDetails(0, Me)
                 Else
                     ParentPositionCollection.ParentPositionenModel.KalkDetailsAlternativ.Init(True, False, False)
                 End If
                 If ParentPositionCollection.ParentPositionenModel.KalkDetailsEventual Is Nothing Then
-                    ParentPositionCollection.ParentPositionenModel.KalkDetailsEventual = New clsKalkulationDetails(Me)
+                    ParentPositionCollection.ParentPositionenModel.KalkDetailsEventual = New clsKalkulationDetails(0, Me)
                 Else
                     ParentPositionCollection.ParentPositionenModel.KalkDetailsEventual.Init(True, False, False)
                 End If
@@ -111,7 +111,7 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
                             If P.IsPositionMitPreis() Then
                                 ' In the appointment branch a percentage line always uses
                                 ' quantity/100, with no VAT special case.
-                                If P.Zeilentyp = AuftragPositionsarten.Prozentsumme Then
+                                If P.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag Then
                                     Faktor = P.AktAnzeigeMenge / 100
                                 Else
                                     Faktor = P.AktAnzeigeMenge
@@ -130,7 +130,7 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
                     Loop
                 ElseIf IsPaketAnfang Then
                     If TerminLfdNr = PosEingrenzung.Termin.LfdNr Then PaketKalkulieren(False, False)
-                ElseIf Zeilentyp = AuftragPositionsarten.Zwischensumme OrElse Zeilentyp = AuftragPositionsarten.Prozentsumme Then
+                ElseIf Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme OrElse Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag Then
                     If TerminLfdNr = PosEingrenzung.Termin.LfdNr Then ZwischensummeBerechnen(False)
                 Else
                     PositionKalkulieren(Me, KalkDetails, False, False, PosEingrenzung)
@@ -148,7 +148,7 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
         If IsPaketAnfang Then
             ' The bucket for the start line's own VAT ID must exist before the start line's own
             ' price is written into it.
-            If KalkDetailsPaketAnfangPos_NachMWST(MWSTID) Is Nothing Then KalkDetailsPaketAnfangPos_NachMWST(MWSTID) = New clsKalkulationDetails(Me)
+            If KalkDetailsPaketAnfangPos_NachMWST(MWSTID) Is Nothing Then KalkDetailsPaketAnfangPos_NachMWST(MWSTID) = New clsKalkulationDetails(0, Me)
             Dim P As clsKleinteilElementeEntity
             ' Only VAT IDs 1 to MaxMWSTID are reset, and index 0 is left as it is.
             For k As Integer = 1 To Regieauftrag.ProjektRegieVorgaben.MaxMWSTID
@@ -169,7 +169,7 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
                     ' The per-VAT buckets are created only when a line with that VAT ID first
                     ' appears.
                     If KalkDetails_NachMWST(P.MWSTID) Is Nothing Then
-                        KalkDetails_NachMWST(P.MWSTID) = New clsKalkulationDetails(Me)
+                        KalkDetails_NachMWST(P.MWSTID) = New clsKalkulationDetails(0, Me)
                         KalkDetails_NachMWST(P.MWSTID).MWSTID = P.MWSTID
                     End If
                     ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(KalkDetails_NachMWST(P.MWSTID), P.KalkDetails * P.AktAnzeigeMenge, ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren, True, False, True, True, True)
@@ -220,7 +220,7 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
         Dim DBDateiname As String
         ' Files outside the "$Daten$" path are copied into the order's image folder. Files already
         ' under it are linked where they are.
-        If InStr(ProgPfad.MakeDateinameAllgemein(Dateiname), "$Daten$", CompareMethod.Text) = 0 Then
+        If InStr(Quatero.Basis.App.ProgPfad.MakeDateinameAllgemein(Dateiname), "$Daten$", CompareMethod.Text) = 0 Then
             Dim fi As New IO.FileInfo(Dateiname)
             DBDateiname = clsVorgaben.GetRegieBilderPfad(AuftragNr) & fi.Name
             FileCopy(Dateiname, DBDateiname)
@@ -230,7 +230,7 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
         ' The row goes both into the table and into Dateilinks. RemoveDateilink takes it out of
         ' both, so the two must stay in step.
         Dim D As New clsKT_Positionen_DateilinksEntity(Me, ParentPositionCollection.PosDateilinksDataTable.NewKT_Positionen_DateiLinksRow)
-        D.Dateiname = ProgPfad.MakeDateinameAllgemein(DBDateiname)
+        D.Dateiname = Quatero.Basis.App.ProgPfad.MakeDateinameAllgemein(DBDateiname)
         D.BildTyp = 1
         ParentPositionCollection.PosDateilinksDataTable.AddKT_Positionen_DateiLinksRow(D.Row)
         Me.Dateilinks.Add(D)
@@ -386,7 +386,7 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
         Get
             ' The quantity is locked for hierarchy, subtotal and percentage lines as well as for
             ' read-only lines.
-            Return PositionReadOnly OrElse IsHierarchiestufe OrElse Zeilentyp = AuftragPositionsarten.Zwischensumme OrElse Zeilentyp = AuftragPositionsarten.Prozentsumme
+            Return PositionReadOnly OrElse IsHierarchiestufe OrElse Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme OrElse Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag
         End Get
     End Property
 

@@ -18,7 +18,7 @@ Imports Quatero.Kundendienst.Allgemein
 <Serializable>
 Partial Public Class clsKleinteilElementeEntity
     Inherits clsBaseProjektRegiePosition
-    Implements INotifyPropertyChanged, Quatero.Basis.WPF.IEvrovanEingabeschemaToModel, Quatero.ProjektRegieauftrag.Basis.IPositionDateilinkverarbeitung
+    Implements INotifyPropertyChanged, Quatero.Basis.Interfaces.IEvrovanEingabeschemaToModel, Quatero.ProjektRegieauftrag.Basis.IPositionDateilinkverarbeitung
     Const cListenpreis As String = "Listenpreis"
 
 #Region "Properties"
@@ -78,7 +78,7 @@ Partial Public Class clsKleinteilElementeEntity
 
     Public ReadOnly Property IsGesamtkalkulation As Boolean
         Get
-            Return Zeilentyp = AuftragPositionsarten.Gesamtkalkulation
+            Return Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Gesamtkalkulation
         End Get
     End Property
 
@@ -114,7 +114,7 @@ Partial Public Class clsKleinteilElementeEntity
     Public Property MaterialZuAbschlagAnteilEP As Double
         Get
             ' Labour lines carry no material share.
-            If Zeilentyp = AuftragPositionsarten.Lohnposition Then
+            If Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_StundenLohn Then
                 Return 0
             Else
                 Return MaterialEPOhneProzZuschlag * ProzentZuAbschlag / 100
@@ -127,7 +127,7 @@ Partial Public Class clsKleinteilElementeEntity
 
     Public Property MaterialEPOhneProzZuschlag As Double
         Get
-            If Zeilentyp = AuftragPositionsarten.Lohnposition Then
+            If Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_StundenLohn Then
                 Return 0
             Else
                 ' With list price calculation the base is EK times Multi, otherwise EK times
@@ -279,7 +279,7 @@ Partial Public Class clsKleinteilElementeEntity
             HLTable = HLAdapPos.GetDataByHKZ_BestellNr(HKZ, BestellNummer)
         End Using
         If HLTable.Rows.Count > 0 Then
-            CType(Heatinglabel, clsBaseDatenhandling).ReadFromDataRow(HLTable.Rows(0))
+            CType(Heatinglabel, Quatero.ProjektRegieauftrag.Basis.clsBaseDatenhandling).ReadFromDataRow(HLTable.Rows(0))
         End If
 
     End Sub
@@ -328,7 +328,7 @@ Partial Public Class clsKleinteilElementeEntity
     End Sub
 
 
-    Public Shared Sub PositionKalkulieren(Pos As clsKleinteilElementeEntity, SaveInKalkDetails As clsKalkulationDetails, MittelwerteBerechnen As Boolean, UseTempCopy As Boolean, KalkEingrenzung As clsPositionenEingrenzung)
+    Public Overloads Shared Sub PositionKalkulieren(Pos As clsKleinteilElementeEntity, SaveInKalkDetails As clsKalkulationDetails, MittelwerteBerechnen As Boolean, UseTempCopy As Boolean, KalkEingrenzung As clsPositionenEingrenzung)
         ' Details are reset first, so an ignored line contributes zeros rather than stale
         ' values.
         SaveInKalkDetails.Init(True, False, False)
@@ -342,7 +342,7 @@ Partial Public Class clsKleinteilElementeEntity
             Dim objAuftrag As clsRegieauftrag = Pos.Regieauftrag
             ' A customer closing sum goes to the discount field when negative and to the
             ' surcharge field otherwise. With OhneBerechnung it contributes nothing.
-            If Pos.Zeilentyp = AuftragPositionsarten.SchlußsummeKunde Then
+            If Pos.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag_Rechnungsabschluss Then
                 If Not Pos.OhneBerechnung Then
                     If Pos.GP < 0 Then
                         SaveInKalkDetails.EURAbschlag = Pos.ParentPositionCollection.BetragInDruckwaehrung(Pos.GP)
@@ -382,7 +382,7 @@ Partial Public Class clsKleinteilElementeEntity
             End If
 
         Else
-            If Pos.Zeilentyp = AuftragPositionsarten.SchlußsummeKunde Then
+            If Pos.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag_Rechnungsabschluss Then
                 If Pos.OhneBerechnung = False Then
                     If Pos.GP < 0 Then
                         SaveInKalkDetails.EURAbschlag = Pos.GP
@@ -418,14 +418,14 @@ Partial Public Class clsKleinteilElementeEntity
         End If
         ' Runs in both currency branches. It needs Regieauftrag to be set, because it reads
         ' the minutes per work value from it.
-        If Pos.Zeilentyp = AuftragPositionsarten.Arbeitswerte Then
+        If Pos.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Arbeitswert Then
             SaveInKalkDetails.ArbeitswerteAnzahl = 1
             SaveInKalkDetails.ArbeitswerteMinuten = Pos.Regieauftrag.MinutenProArbeitswert
         End If
     End Sub
 
 
-    Public ReadOnly Property TextergaenzungenNichtBearbeitet As Boolean Implements IEvrovanEingabeschemaToModel.TextergaenzungenNichtBearbeitet
+    Public ReadOnly Property TextergaenzungenNichtBearbeitet As Boolean
         Get
             Return False
         End Get
@@ -551,7 +551,7 @@ Partial Public Class clsKleinteilElementeEntity
 
     Public ReadOnly Property PosEingrenzungVisible As Boolean
         Get
-            Return Zeilentyp = AuftragPositionsarten.Schlußsummeanforderung OrElse Zeilentyp = AuftragPositionsarten.Zwischensummeanforderung
+            Return Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_GesamtSumme OrElse Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme
         End Get
     End Property
 

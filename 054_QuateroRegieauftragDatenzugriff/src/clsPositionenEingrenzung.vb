@@ -102,33 +102,33 @@ Public Class clsPositionenEingrenzung
         Get
             Dim tResult As Date = Date.Today
             Select Case Regieauftrag.AuftragStatus
-                Case TypAuftragStatus.iAn_Angebot
+                Case TypAuftragStatus.RegieAngebot
                     If Regieauftrag.Angebot_GedrucktAm.HasValue Then
                         tResult = Regieauftrag.Angebot_GedrucktAm
                     End If
-                Case TypAuftragStatus.iAn_Arbeitsauftrag
+                Case TypAuftragStatus.RegieArbeitsauftrag
                     If Regieauftrag.Arbeitsauftrag_GedrucktAm.HasValue Then
                         tResult = Regieauftrag.Arbeitsauftrag_GedrucktAm
                     End If
-                Case TypAuftragStatus.iAn_Auftrag, TypAuftragStatus.iAn_Wartungsauftrag
+                Case TypAuftragStatus.RegieAuftrag, TypAuftragStatus.RegieWartungsauftrag
                     If Regieauftrag.Auftrag_GedrucktAm.HasValue Then
                         tResult = Regieauftrag.Auftrag_GedrucktAm
                     End If
-                Case TypAuftragStatus.iAn_Gutschrift
+                Case TypAuftragStatus.RegieGutschrift
                     If Regieauftrag.Gutschrift_GedrucktAm.HasValue Then
                         tResult = Regieauftrag.Gutschrift_GedrucktAm
                     End If
 
-                Case TypAuftragStatus.iAn_Lieferschein
+                Case TypAuftragStatus.RegieLieferschein
                     If Regieauftrag.Lieferschein_GedrucktAm.HasValue Then
                         tResult = Regieauftrag.Lieferschein_GedrucktAm
                     End If
-                Case TypAuftragStatus.iAn_Rechnung, TypAuftragStatus.iAn_Wartungsrechnung
+                Case TypAuftragStatus.RegieRechnung, TypAuftragStatus.RegieWartungsrechnung
                     If Regieauftrag.RechnungsDatum.HasValue Then
                         tResult = Regieauftrag.RechnungsDatum
                     End If
 
-                Case TypAuftragStatus.iAn_Sammelrechnung
+                Case TypAuftragStatus.RegieSammelrechnung
                     If Regieauftrag.RechnungsDatum.HasValue Then
                         tResult = Regieauftrag.RechnungsDatum
                     End If
@@ -138,19 +138,19 @@ Public Class clsPositionenEingrenzung
         End Get
         Set(ByVal value As Date)
             Select Case Regieauftrag.AuftragStatus
-                Case TypAuftragStatus.iAn_Angebot
+                Case TypAuftragStatus.RegieAngebot
                     Regieauftrag.Angebot_GedrucktAm = value
-                Case TypAuftragStatus.iAn_Arbeitsauftrag
+                Case TypAuftragStatus.RegieArbeitsauftrag
                     Regieauftrag.Arbeitsauftrag_GedrucktAm = value
-                Case TypAuftragStatus.iAn_Wartungsauftrag, TypAuftragStatus.iAn_Auftrag
+                Case TypAuftragStatus.RegieWartungsauftrag, TypAuftragStatus.RegieAuftrag
                     Regieauftrag.Auftrag_GedrucktAm = value
-                Case TypAuftragStatus.iAn_Gutschrift
+                Case TypAuftragStatus.RegieGutschrift
                     Regieauftrag.Gutschrift_GedrucktAm = value
-                Case TypAuftragStatus.iAn_Lieferschein
+                Case TypAuftragStatus.RegieLieferschein
                     Regieauftrag.Lieferschein_GedrucktAm = value
-                Case TypAuftragStatus.iAn_Wartungsrechnung, TypAuftragStatus.iAn_Rechnung
+                Case TypAuftragStatus.RegieWartungsrechnung, TypAuftragStatus.RegieRechnung
                     Regieauftrag.RechnungsDatum = value
-                Case TypAuftragStatus.iAn_Sammelrechnung
+                Case TypAuftragStatus.RegieSammelrechnung
                     Regieauftrag.RechnungsDatum = value
 
             End Select

@@ -188,7 +188,7 @@ Public Class clsRegieAdresse
                     ' written, but the other fields keep their values.
                     If value > 0 Then
                         ' This lookup always uses the customer group, whatever the address type.
-                        Adr = New Adresse(value, AdrGruppe.Kunden)
+                        Adr = New Adresse(value, Quatero.Adressen.Allgemein.AdrGruppe.Kunde)
                         If Not Adr Is Nothing Then
                             Adr.Nachlesen()
                         End If
@@ -988,13 +988,13 @@ Public Class clsRegieAdresse
                     ' Types 1, 3 and 4 are looked up in the customer group; type 2 uses the group
                     ' stored in the header. For any other AdrArt, Adr stays Nothing and no master
                     ' data is read.
-                    Adr = New Adresse(Regieauftrag.RegieDaten.KundenNummer, AdrGruppe.Kunden)
+                    Adr = New Adresse(Regieauftrag.RegieDaten.KundenNummer, Quatero.Adressen.Allgemein.AdrGruppe.Kunde)
                 Case 2
                     Adr = New Adresse(Regieauftrag.RegieDaten.WB_KundenNummer, Regieauftrag.RegieDaten.WB_Gruppe)
                 Case 3
-                    Adr = New Adresse(Regieauftrag.RegieDaten.B_KundenNummer, AdrGruppe.Kunden)
+                    Adr = New Adresse(Regieauftrag.RegieDaten.B_KundenNummer, Quatero.Adressen.Allgemein.AdrGruppe.Kunde)
                 Case 4
-                    Adr = New Adresse(Regieauftrag.RegieDaten.P_KundenNummer, AdrGruppe.Kunden)
+                    Adr = New Adresse(Regieauftrag.RegieDaten.P_KundenNummer, Quatero.Adressen.Allgemein.AdrGruppe.Kunde)
             End Select
             If Not Adr Is Nothing Then
                 Adr.Nachlesen()
@@ -1025,7 +1025,7 @@ Public Class clsRegieAdresse
                 Me.ReadFromKleinteilKopf(Regieauftrag)
                 Me.AuftragNr = Regieauftrag.AuftragNr
                 ' Newly created address rows start with the order status Angebot.
-                Me.objRow.AuftragStatus = TypAuftragStatus.Angebot
+                Me.objRow.AuftragStatus = TypAuftragStatus.RegieAngebot
                 ' The row is appended to the table only after its fields, order number and status
                 ' are set.
                 Regieauftrag.TableKleinteil_Adr.AddKleinteil_AdrRow(objRow)
@@ -1035,7 +1035,7 @@ Public Class clsRegieAdresse
                     Me.AdrArtNr = AdrArt
                     Me.ReadFromAdresse(Adr)
                     Me.AuftragNr = Regieauftrag.AuftragNr
-                    Me.objRow.AuftragStatus = TypAuftragStatus.Angebot
+                    Me.objRow.AuftragStatus = TypAuftragStatus.RegieAngebot
                     Regieauftrag.TableKleinteil_Adr.AddKleinteil_AdrRow(objRow)
                 Else
                     ' An existing row is overwritten with the master address when its number was

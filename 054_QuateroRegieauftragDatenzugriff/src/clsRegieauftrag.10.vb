@@ -28,7 +28,7 @@ Partial Public Class clsRegieauftrag
     Public Delegate Sub VorgangDetailsChangedEventHandler()
 #End Region
 
-    Public ReadOnly Property MemoMeisterDatenVorhanden As Boolean Implements IProjektRegieVorgang.MemoMeisterDatenVorhanden
+    Public ReadOnly Property MemoMeisterDatenVorhanden As Boolean
         Get
             ' SQL is only run when there is a project number, MemoMeister is active and logged in,
             ' and the order exists. Quotes are doubled to keep the number inside the SQL literal.
@@ -50,25 +50,25 @@ Partial Public Class clsRegieauftrag
             End If
         End Get
     End Property
-    Public ReadOnly Property MemoMeisterAktiv As Boolean Implements IProjektRegieVorgang.MemoMeisterAktiv
+    Public ReadOnly Property MemoMeisterAktiv As Boolean
         Get
             ' Both flags are required here, while CraftnoteAktiv needs only the active flag.
             Return App.Globals.MemoMeisterAktiv AndAlso App.Globals.MemoMeisterLoggedIn
         End Get
     End Property
-    Public ReadOnly Property MemoMeisterZielverzeichnis As String Implements IProjektRegieVorgang.MemoMeisterZielverzeichnis
+    Public ReadOnly Property MemoMeisterZielverzeichnis As String
         Get
             Return "01 Quatero Dokumente"
         End Get
     End Property
 
-    Public ReadOnly Property CraftnoteAktiv As Boolean Implements IProjektRegieVorgang.CraftnoteAktiv
+    Public ReadOnly Property CraftnoteAktiv As Boolean
         Get
             Return App.Globals.CraftnoteAktiv
         End Get
     End Property
 
-    Public ReadOnly Property CraftnoteDatenVorhanden As Boolean Implements IProjektRegieVorgang.CraftnoteDatenVorhanden
+    Public ReadOnly Property CraftnoteDatenVorhanden As Boolean
         Get
             If Me.RegieDaten.ProjektNummer <> "" AndAlso
                 App.Globals.CraftnoteAktiv Then
@@ -87,20 +87,20 @@ Partial Public Class clsRegieauftrag
         End Get
     End Property
 
-    Public ReadOnly Property CraftnoteZielverzeichnis As String Implements IProjektRegieVorgang.CraftnoteZielverzeichnis
+    Public ReadOnly Property CraftnoteZielverzeichnis As String
         Get
             Return "01 Quatero Dokumente"
         End Get
     End Property
 
-    Public ReadOnly Property DigiProjektMappeDatenVorhanden As Boolean Implements IProjektRegieVorgang.DigiProjektMappeDatenVorhanden
+    Public ReadOnly Property DigiProjektMappeDatenVorhanden As Boolean
         Get
             ' OrElse skips the MemoMeister query when Craftnote data is already found.
             Return CraftnoteDatenVorhanden OrElse MemoMeisterDatenVorhanden
         End Get
     End Property
 
-    Public Sub Position_VorgabenChecken(P As clsKleinteilElementeEntity, ZielCollection As clsKleinteilElementeCollection) Implements IProjektRegieVorgang.Position_VorgabenChecken
+    Public Sub Position_VorgabenChecken(P As clsKleinteilElementeEntity, ZielCollection As clsKleinteilElementeCollection)
         P.Langtext_Drucken = False
         If ProjektRegieVorgaben.Regie_KundenRabatt <> 0 Then
             ' The order discount is copied only onto items with no discount of their own, with its
@@ -143,7 +143,7 @@ Partial Public Class clsRegieauftrag
 
     End Sub
 
-    Public Sub PositionMultisPruefen(Pos As clsKleinteilElementeEntity) Implements IProjektRegieVorgang.PositionMultisPruefen
+    Public Sub PositionMultisPruefen(Pos As clsKleinteilElementeEntity)
         ' Zero means unset. Values that are already set stay as they are.
         If Pos.Multi = 0 Then
             Pos.Multi = RegieDaten.ListeMulti
@@ -168,6 +168,19 @@ Partial Public Class clsRegieauftrag
             Return Nothing
         End If
     End Function
+
+    ''' <summary>
+    ''' Counterpart of GetSonstDatenRow: sets the value of the row with this status, key and kind,
+    ''' adding the row when there is none. SaveChangesSonstDaten writes it.
+    ''' </summary>
+    Public Sub SetSonstDaten(AuftragStatus As Integer, SonstKey As String, WertID As evrovanRegieauftragSonstigeDaten.TypSonstigeRegieDaten, Wert As String)
+        Dim objRow As tblKleinteil_SonstDaten.Kleinteil_SonstDatenRow = GetSonstDatenRow(AuftragStatus, SonstKey, WertID)
+        If objRow Is Nothing Then
+            TableKleinteil_SonstDaten.AddKleinteil_SonstDatenRow(AuftragNr, AuftragStatus, SonstKey, WertID, Wert)
+        Else
+            objRow.Wert = Wert
+        End If
+    End Sub
 
     Public Sub SaveChangesSonstDaten()
         If objTableKleinteil_SonstDaten IsNot Nothing Then
@@ -200,7 +213,7 @@ Partial Public Class clsRegieauftrag
 
     Public Property ZUGFeRD_Variante As Integer
         Get
-            Dim dsonst As tblKleinteil_SonstDaten.Kleinteil_SonstDatenRow = GetSonstDatenRow(AuftragStatus.Angebot,
+            Dim dsonst As tblKleinteil_SonstDaten.Kleinteil_SonstDatenRow = GetSonstDatenRow(AuftragStatus.RegieAngebot,
                                                                                         "",
                                                                                         evrovanRegieauftragSonstigeDaten.TypSonstigeRegieDaten.ZUGFeRDVariante)
 
@@ -213,7 +226,7 @@ Partial Public Class clsRegieauftrag
             End If
         End Get
         Set(value As Integer)
-            SetSonstDaten(AuftragStatus.Angebot,
+            SetSonstDaten(AuftragStatus.RegieAngebot,
                                                  "",
                                                  evrovanRegieauftragSonstigeDaten.TypSonstigeRegieDaten.ZUGFeRDVariante,
                                                  value)
@@ -239,7 +252,7 @@ Partial Public Class clsRegieauftrag
         End Set
     End Property
 
-    Public Property XRechnungErzeugen As Boolean Implements IProjektRegieVorgang.XRechnungErzeugen
+    Public Property XRechnungErzeugen As Boolean
         Get
             ' Variant 8 and any value with bit 8 set count as XRechnung (for example 9, 12 or 13),
             ' and so does 17, which lacks that bit. A variant of 9 is therefore XRechnung and
@@ -252,7 +265,7 @@ Partial Public Class clsRegieauftrag
         End Set
     End Property
 
-    Public ReadOnly Property XRechnung_LeitwegID_OK As Boolean Implements IProjektRegieVorgang.XRechnung_LeitwegID_OK
+    Public ReadOnly Property XRechnung_LeitwegID_OK As Boolean
         Get
             ' The ID is only required for XRechnung. Without XRechnung this is true whatever
             ' LeitwegID holds.
@@ -262,7 +275,7 @@ Partial Public Class clsRegieauftrag
 
     Public Property LeitwegID As String
         Get
-            Dim ld_db As tblKleinteil_SonstDaten.Kleinteil_SonstDatenRow = GetSonstDatenRow(AuftragStatus.Angebot,
+            Dim ld_db As tblKleinteil_SonstDaten.Kleinteil_SonstDatenRow = GetSonstDatenRow(AuftragStatus.RegieAngebot,
                                                                                             "",
                                                                                             evrovanRegieauftragSonstigeDaten.TypSonstigeRegieDaten.LeitwegID)
             If ld_db IsNot Nothing Then
@@ -271,7 +284,7 @@ Partial Public Class clsRegieauftrag
             Return ""
         End Get
         Set(value As String)
-            SetSonstDaten(AuftragStatus.Angebot,
+            SetSonstDaten(AuftragStatus.RegieAngebot,
                                  "",
                                  evrovanRegieauftragSonstigeDaten.TypSonstigeRegieDaten.LeitwegID,
                                  value.ToString)
@@ -301,11 +314,11 @@ Partial Public Class clsRegieauftrag
         End Get
     End Property
 
-    Public Function ZUGFeRD_Uebertragung_Moeglich() As Boolean
+    Public Function ZUGFeRD_Uebertragung_Moeglich() As Boolean Implements IZUGFeRD_DateianhangVerarbeitung.ZUGFeRD_Uebertragung_Moeglich
         Return XRechnungErzeugen OrElse ZUGFeRD2_1_Erzeugen
     End Function
 
-    Public Function ZUGFeRD_Uebtragung(Dateiname As String) As Boolean
+    Public Function ZUGFeRD_Uebtragung(Dateiname As String) As Boolean Implements IZUGFeRD_DateianhangVerarbeitung.ZUGFeRD_Uebtragung
         Dim gd As Quatero.ProjektRegieauftrag.Basis.clsZUGFeRD_Dateianhang = ZUGFeRD_Dokumente.FindDateiname(Dateiname)
         If gd IsNot Nothing Then
             ' A file name that is not in the list counts as not transferred.
@@ -319,7 +332,7 @@ Partial Public Class clsRegieauftrag
         Return ZUGFeRD_Dokumente.FindDateiname(Dateiname)
     End Function
 
-    Public Sub ToggleZUGFeRD_Uebtragung(Dateien As System.Collections.IList)
+    Public Sub ToggleZUGFeRD_Uebtragung(Dateien As System.Collections.IList) Implements IZUGFeRD_DateianhangVerarbeitung.ToggleZUGFeRD_Uebtragung
         If Dateien IsNot Nothing Then
             ' Every entry must be a clsFile, or the loop's cast fails.
             For Each datei As clsFile In Dateien

@@ -103,10 +103,10 @@ Partial Public Class clsRegieauftrag
 #End Region
 
 #Region "InterneBestellnummer"
-    Public Function GetInterneBestellnummern() As clsInterneBestellnummern
+    Public Function GetInterneBestellnummern() As Quatero.ProjektRegieauftrag.Basis.clsInterneBestellnummern
         ' Created on first use. Every later call returns the same instance.
         If objInterneBestellnummern Is Nothing Then
-            objInterneBestellnummern = New clsInterneBestellnummern
+            objInterneBestellnummern = New Quatero.ProjektRegieauftrag.Basis.clsInterneBestellnummern
         End If
         Return objInterneBestellnummern
     End Function
@@ -114,20 +114,20 @@ Partial Public Class clsRegieauftrag
 
 #Region "Kommission"
 
-    Public Property Kommission As String Implements IProjektRegieVorgang.Kommission
+    Public Property Kommission As String
         Get
             Return SonstigeDaten.Kommission
         End Get
         Set(value As String)
             SonstigeDaten.Kommission = value
-            OnPropertyChanged("Kommission")
+            PropertyChanged("Kommission")
         End Set
     End Property
 #End Region
 
 #Region "UseArbeitswerte"
 
-    Public Property UseArbeitswerte() As Boolean
+    Public Property UseArbeitswerte() As Boolean Implements IProjektRegieVorgang.UseArbeitswerte
         Get
             ' The stored value is read only while the field holds -1. After that, the cached value
             ' is returned, and the setter changes only the field.
@@ -156,10 +156,10 @@ Partial Public Class clsRegieauftrag
             Else
                 intUseArbeitswerte = 1
             End If
-            OnPropertyChanged("UseArbeitswerte")
+            PropertyChanged("UseArbeitswerte")
         End Set
     End Property
-    Public Property PreisProArbeitswert() As Double
+    Public Property PreisProArbeitswert() As Double Implements IProjektRegieVorgang.PreisProArbeitswert
         Get
             ' -99 acts as the not-yet-read marker. Setting the property to -99 makes the next get
             ' read the stored value again. "12,50" is read as 12.5.
@@ -176,22 +176,22 @@ Partial Public Class clsRegieauftrag
         End Get
         Set(value As Double)
             dblPreisProArbeitswert = value
-            OnPropertyChanged("PreisProArbeitswert")
+            PropertyChanged("PreisProArbeitswert")
         End Set
     End Property
-    Public Property MinutenProArbeitswert As Double
+    Public Property MinutenProArbeitswert As Double Implements IProjektRegieVorgang.MinutenProArbeitswert
         Get
             Return RegieDaten.MinutenProArbeitswert
         End Get
         Set(value As Double)
             RegieDaten.MinutenProArbeitswert = value
-            OnPropertyChanged("MinutenProArbeitswert")
+            PropertyChanged("MinutenProArbeitswert")
         End Set
     End Property
 #End Region
 
 #Region "InTerminplaner Verwaltung"
-    Public Property InTerminplanerAnzeigen As Boolean Implements IProjektRegieVorgang.InTerminplanerAnzeigen
+    Public Property InTerminplanerAnzeigen As Boolean
         Get
             ' Not cached: each read asks the scheduler provider again.
             Return tpProjektObjektProvider.IsProjektInTerminplaner(AuftragNr, tpProjektObjektProvider.ProjektArt.Regieauftrag)
@@ -202,7 +202,7 @@ Partial Public Class clsRegieauftrag
             Else
                 tpProjektObjektProvider.ProjektInTerminplanerAusblenden(AuftragNr, tpProjektObjektProvider.ProjektArt.Regieauftrag)
             End If
-            OnPropertyChanged("InTerminplanerAnzeigen")
+            PropertyChanged("InTerminplanerAnzeigen")
         End Set
     End Property
 
@@ -222,7 +222,7 @@ Partial Public Class clsRegieauftrag
                 strAbgerechnetMitAuftragNr = objTable.Rows(0).Item("AuftragNr")
                 ' An order already in status Rechnung is reported as Archiv. Its key then becomes
                 ' the invoice number from Auftrag, or empty if there is none.
-                If objTable.Rows(0).Item("AuftragStatus") = evrovanProjektauftrag.TypAuftragStatus.Rechnung Then
+                If objTable.Rows(0).Item("AuftragStatus") = evrovanProjektauftrag.TypAuftragStatus.RegieRechnung Then
                     intAbgerechnetMitAuftragStatus = evrovanProjektauftrag.TypAuftragStatus.Archiv
                     ' Apostrophes are doubled so the order number stays inside the SQL string
                     ' literal.
@@ -238,11 +238,11 @@ Partial Public Class clsRegieauftrag
             End If
             ' Notifications are raised after all fields are set, so bound views read consistent
             ' values.
-            OnPropertyChanged("AbgerechnetMitProjektauftragNr")
-            OnPropertyChanged("AbgerechnetMitProjektauftragStatus")
-            OnPropertyChanged("AbgerechnetMitProjektauftragSonstKey")
-            OnPropertyChanged("KannVerrechnetWerden")
-            OnPropertyChanged("AbgerechnetMitProjektauftrag")
+            PropertyChanged("AbgerechnetMitProjektauftragNr")
+            PropertyChanged("AbgerechnetMitProjektauftragStatus")
+            PropertyChanged("AbgerechnetMitProjektauftragSonstKey")
+            PropertyChanged("KannVerrechnetWerden")
+            PropertyChanged("AbgerechnetMitProjektauftrag")
         End Using
     End Sub
     Public ReadOnly Property AbgerechnetMitProjektauftragNr As String
@@ -295,7 +295,7 @@ Partial Public Class clsRegieauftrag
         End Get
         Set(value As String)
             RegieDaten.SonderBemerkung = value
-            OnPropertyChanged("Bemerkung")
+            PropertyChanged("Bemerkung")
         End Set
     End Property
 
@@ -305,7 +305,7 @@ Partial Public Class clsRegieauftrag
         End Get
         Set(value As Boolean)
             blnInterneBemerkungAnzeigen = value
-            OnPropertyChanged("InterneBemerkungAnzeigen")
+            PropertyChanged("InterneBemerkungAnzeigen")
         End Set
     End Property
     Public ReadOnly Property InterneBemerkung As String
@@ -318,7 +318,7 @@ Partial Public Class clsRegieauftrag
 #End Region
 
 #Region "IGobd"
-    Public Function SetTestIndicator() As Boolean
+    Public Function SetTestIndicator() As Boolean Implements IZUGFeRDErzeugung.SetTestIndicator
         ' Always returns False.
         Return False
     End Function
@@ -355,7 +355,7 @@ Partial Public Class clsRegieauftrag
 #End Region
 
 #Region "Rundung"
-    Public Function RundungstabelleVerwenden() As Boolean
+    Public Function RundungstabelleVerwenden() As Boolean Implements IProjektRegieVorgang.RundungstabelleVerwenden
         Return UseRundung
     End Function
 
@@ -365,7 +365,7 @@ Partial Public Class clsRegieauftrag
         End Get
         Set(value As Boolean)
             SonstigeDaten.RundungstabelleVerwenden = value
-            OnPropertyChanged("UseRundung")
+            PropertyChanged("UseRundung")
         End Set
     End Property
 
@@ -381,14 +381,14 @@ Partial Public Class clsRegieauftrag
         ' Example with Zahlziel 14 and a print on the 15th of a 31-day month: the month-end rule
         ' gives the 14th of the next month, otherwise the 29th.
         If ZahlzielZuMonatsende Then
-            Return DateAdd(DateInterval.Day, Zahlziel, GetMonatsende(Druckdatum))
+            Return DateAdd(DateInterval.Day, Zahlziel, Quatero.Basis.Datentypen.UtilDate.GetMonatsende(Druckdatum))
         Else
             Return DateAdd(DateInterval.Day, Zahlziel, Druckdatum)
         End If
     End Function
 #End Region
 
-    Public ReadOnly Property XRechnungMeldungen As List(Of clsPositionFehlerWarnung) Implements IZUGFeRD_DateianhangVerarbeitung.XRechnungMeldungen
+    Public ReadOnly Property XRechnungMeldungen As List(Of clsPositionFehlerWarnung)
         Get
             ' Every read clears and refills the same list instance. A list obtained earlier
             ' changes along with it.
@@ -405,7 +405,7 @@ Partial Public Class clsRegieauftrag
                 objXRechnungMeldungen.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.BankverbindungFehlt, "Bankverbindung fehlt"))
             End If
             If Sachbearbeiter = "" Then
-                objXRechnungMeldungen.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.SachbearbeiterFehlt, "Sachbearbeiter muß angegeben werden"))
+                objXRechnungMeldungen.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.SachbearbeiterFehlerhaft, "Sachbearbeiter muß angegeben werden"))
             Else
                 ' Without an address number, the name is matched as a prefix via "%". The company
                 ' phone and eMail then stand in for the contact details. An empty value is an
@@ -415,16 +415,16 @@ Partial Public Class clsRegieauftrag
                         Dim objTableP = ta.GetDataByGruppe_LikeSuchname(4, Sachbearbeiter & "%")
                         If objTableP.Rows.Count > 1 Then
                             If Firmendaten.Telefon = "" Then
-                                objXRechnungMeldungen.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.SachbearbeiterFehlt, "Sachbearbeiter kann {0} Personal zugeordnet werden".Replace("{0}", "nicht eindeutig einem")))
+                                objXRechnungMeldungen.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.SachbearbeiterFehlerhaft, "Sachbearbeiter kann {0} Personal zugeordnet werden".Replace("{0}", "nicht eindeutig einem")))
                             End If
                         Else
-                            objXRechnungMeldungen.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.SachbearbeiterFehlt, "Sachbearbeiter kann {0} Personal zugeordnet werden".Replace("{0}", "keinem")))
+                            objXRechnungMeldungen.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.SachbearbeiterFehlerhaft, "Sachbearbeiter kann {0} Personal zugeordnet werden".Replace("{0}", "keinem")))
                         End If
                     End Using
                     If Firmendaten.Telefon = "" Then
-                        objXRechnungMeldungen.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.TelefonnummerAbsenderFehlt, "In den Firmendaten wurde keine {0} angegeben".Replace("{0}", "Telefonnummer")))
+                        objXRechnungMeldungen.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.EigeneTelefonNrFehlt, "In den Firmendaten wurde keine {0} angegeben".Replace("{0}", "Telefonnummer")))
                     Else
-                        objXRechnungMeldungen.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.TelefonnummerAbsenderFehlt, "Telefonnummer der Firmendaten wird verwendet " & Firmendaten.Telefon))
+                        objXRechnungMeldungen.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.EigeneTelefonNrFehlt, "Telefonnummer der Firmendaten wird verwendet " & Firmendaten.Telefon))
                     End If
                     If Firmendaten.eMail = "" Then
                         objXRechnungMeldungen.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.eMailAbsenderFehlt, "In den Firmendaten wurde keine {0} angegeben".Replace("{0}", "eMail")))
@@ -436,9 +436,9 @@ Partial Public Class clsRegieauftrag
                     ' own phone or eMail is empty.
                     If AuswahlSachbearbeiter.Telefon = "" Then
                         If Firmendaten.Telefon = "" Then
-                            objXRechnungMeldungen.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.TelefonnummerAbsenderFehlt, "In den Firmendaten wurde keine {0} angegeben".Replace("{0}", "Telefonnummer")))
+                            objXRechnungMeldungen.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.EigeneTelefonNrFehlt, "In den Firmendaten wurde keine {0} angegeben".Replace("{0}", "Telefonnummer")))
                         Else
-                            objXRechnungMeldungen.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.TelefonnummerAbsenderFehlt, "Telefonnummer der Firmendaten wird verwendet " & Firmendaten.Telefon))
+                            objXRechnungMeldungen.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.EigeneTelefonNrFehlt, "Telefonnummer der Firmendaten wird verwendet " & Firmendaten.Telefon))
                         End If
                     End If
                     If AuswahlSachbearbeiter.eMail = "" Then

@@ -28,7 +28,7 @@ Partial Public Class clsRegieauftrag
     Public Function CreateZUGFeRD2_1_XMLDatei(AuftragStatus As Integer, SonstKey As String, Druckdatum As Date, _Druckwährung As String,
                        Brutto As Double, Netto As Double, MWSTSatz As Double,
                        VorgabeXMLDateiname As String, FormNummer As Integer, VorlageNr As Integer, SkontoBeträge As List(Of clsSkontoTeilbetrag),
-                       _XRechnungErstellen As Boolean, PDFDateiname As String, UseTMPDrucktabelle As Boolean) As String Implements IZUGFeRDErzeugung.CreateZUGFeRD2_1_XMLDatei
+                       _XRechnungErstellen As Boolean, PDFDateiname As String, UseTMPDrucktabelle As Boolean) As String
         ' Builds the ZUGFeRD or XRechnung XML for the given status and key and writes it to
         ' VorgabeXMLDateiname. Sections are appended in the order the schema expects: context,
         ' document, then transaction. Line items are inserted at the front of the transaction
@@ -78,8 +78,8 @@ Partial Public Class clsRegieauftrag
         ' Kopfinformationen zum Dokument ZUGFeRD Teil 1.1
         Dim ExchangedDocumentContext, GuidelineSpecifiedDocumentContextParameter As XmlNode
         ExchangedDocumentContext = RsmCrossIndustryInvoice.AppendChild(XmlDoc.CreateElement("rsm:ExchangedDocumentContext", RsmNameSpace))
-        If Me.AuftragStatus <> Basis.evrovanProjektauftrag.TypAuftragStatus.Angebot And Me.AuftragStatus <> Basis.evrovanProjektauftrag.TypAuftragStatus.AuftragAnzahlung And
-            Me.AuftragStatus <> Basis.evrovanProjektauftrag.TypAuftragStatus.Lieferschein And Me.AuftragStatus <> Basis.evrovanProjektauftrag.TypAuftragStatus.Werbemittel Then
+        If Me.AuftragStatus <> Basis.evrovanProjektauftrag.TypAuftragStatus.RegieAngebot And Me.AuftragStatus <> Basis.evrovanProjektauftrag.TypAuftragStatus.AuftragAnzahlung And
+            Me.AuftragStatus <> Basis.evrovanProjektauftrag.TypAuftragStatus.RegieLieferschein And Me.AuftragStatus <> Basis.evrovanProjektauftrag.TypAuftragStatus.Werbemittel Then
             'Kennzeichnung für den Ersteller der Rechnung, dass es sich um Testdaten handelt (optional) Teil 2.1 
             ExchangedDocumentContext.AppendChild(XmlDoc.CreateElement("ram:TestIndicator")) _
                             .AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(XmlDoc, "udt:Indicator", "true"))
@@ -383,12 +383,12 @@ Partial Public Class clsRegieauftrag
 
                 ' Set-article footer rows are never written as line items.
                 If Not KleinteilePaketErstelltWerden And Not ElteilHierarchieNodeWrittenBody And
-                 _elProjekt.Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Setartikelfuss Then
+                 _elProjekt.Zeilentyp <> Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Setartikelfuss Then
                     ' A priced row needs a nonzero quantity and must not be alternative,
                     ' eventual or ignored. Hierarchy levels are written regardless and get a
                     ' zero price below.
                     If (_elProjekt.AktAnzeigeMenge <> 0 AndAlso _elProjekt.IsPositionMitPreis() AndAlso Not _elProjekt.Alternativ AndAlso Not _elProjekt.Eventual AndAlso Not _elProjekt.Ignorieren) OrElse _elProjekt.IsHierarchiestufe Then
-                        If _elProjekt.ZeilentypKalkulation = evrovanProjektauftrag.AuftragPositionsarten.Kleinpreise_Baugruppe Then
+                        If _elProjekt.ZeilentypKalkulation = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Kleinpreise_Baugruppe Then
                             ' Small-price assemblies are priced per 100 units. The quantity is
                             ' scaled up to match the BasisQuantity of 100 written with the
                             ' prices. For example, a displayed quantity of 2.5 is billed as
@@ -514,7 +514,7 @@ Partial Public Class clsRegieauftrag
                                         ' Prices of small-price assemblies refer to 100 units
                                         ' with unit code P1. This matches the ×100 quantity
                                         ' factor.
-                                        If _elProjekt.ZeilentypKalkulation = evrovanProjektauftrag.AuftragPositionsarten.Kleinpreise_Baugruppe Then
+                                        If _elProjekt.ZeilentypKalkulation = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Kleinpreise_Baugruppe Then
                                             xmlAppliedTradeAllowanceCharge.AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(XmlDoc, "ram:BasisQuantity", "100.0000"), "unitCode", "P1"))
                                         Else
                                             xmlAppliedTradeAllowanceCharge.AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(XmlDoc, "ram:BasisQuantity", "1.0000"), "unitCode", CodelistenMasseinheit.GetZUGFeRDMasseinheit(_elProjekt.Einheit)))
@@ -532,15 +532,15 @@ Partial Public Class clsRegieauftrag
                                         xmlAppliedTradeAllowanceCharge.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(XmlDoc, "ram:ChargeAmount", FormatBetrag(0, 4))) 'Einzelpreis
                                     Else
                                         'Bei Kleinpreisen den Preis aus der Drucktabelle verwenden
-                                        If TmpAktKleinteil IsNot Nothing AndAlso _elProjekt.ZeilentypKalkulation = evrovanProjektauftrag.AuftragPositionsarten.Kleinpreise_Baugruppe Then
+                                        If TmpAktKleinteil IsNot Nothing AndAlso _elProjekt.ZeilentypKalkulation = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Kleinpreise_Baugruppe Then
                                             xmlAppliedTradeAllowanceCharge.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(XmlDoc, "ram:ChargeAmount", FormatBetrag(TmpAktKleinteil.GP, 4))) 'Einzelpreis
                                         Else
                                             xmlAppliedTradeAllowanceCharge.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(XmlDoc, "ram:ChargeAmount", FormatBetrag(_elProjekt.DruckEP, 4))) 'Einzelpreis
                                         End If
                                     End If
-                                    If _elProjekt.ZeilentypKalkulation = evrovanProjektauftrag.AuftragPositionsarten.Kleinpreise_Baugruppe Then
+                                    If _elProjekt.ZeilentypKalkulation = Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Kleinpreise_Baugruppe Then
                                         xmlAppliedTradeAllowanceCharge.AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(XmlDoc, "ram:BasisQuantity", "100.0000"), "unitCode", "P1"))
-                                    ElseIf _elProjekt.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Stundensatz Then
+                                    ElseIf _elProjekt.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_StundenLohn Then
                                         xmlAppliedTradeAllowanceCharge.AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(XmlDoc, "ram:BasisQuantity", "1.0000"), "unitCode", "HUR"))
                                     Else
                                         xmlAppliedTradeAllowanceCharge.AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(XmlDoc, "ram:BasisQuantity", "1.0000"), "unitCode", CodelistenMasseinheit.GetZUGFeRDMasseinheit(_elProjekt.Einheit)))

@@ -174,9 +174,9 @@ Partial Public Class clsRegieauftrag : Implements INotifyPropertyChanged, IProje
             With .AppendChild(doc.CreateElement("ram:ApplicableTradeTax", nsRam))
                 ' The tax is gross minus the net amount rounded to two places. Example: Brutto
                 ' 119.00 and Netto 100.004 give 119.00 - 100.00 = 19.00.
-                .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:CalculatedAmount", FormatBetrag(vorzeichen * (Brutto - SetNachkomma(Netto, 2)), 2)), "currencyID", waehrungsCode))
+                .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:CalculatedAmount", FormatBetrag(vorzeichen * (Brutto - Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(Netto, 2)), 2)), "currencyID", waehrungsCode))
                 .AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:TypeCode", "VAT"))
-                .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:BasisAmount", FormatBetrag(SetNachkomma(vorzeichen * Netto, 2), 2)), "currencyID", waehrungsCode))
+                .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:BasisAmount", FormatBetrag(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(vorzeichen * Netto, 2), 2)), "currencyID", waehrungsCode))
                 .AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ApplicablePercent", FormatBetrag(MWSTSatz, 2)))
             End With
 
@@ -214,23 +214,23 @@ Partial Public Class clsRegieauftrag : Implements INotifyPropertyChanged, IProje
                             ' Example: an invoice on the 1st and a discount date on the 15th
                             ' give 14 days.
                             .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:BasisPeriodMeasure", FormatBetrag(DateDiff(DateInterval.Day, skonto.RechnungDatum, skonto.SkontoZieldatum), 2)), "unitCode", "DAY"))
-                            .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:BasisAmount", FormatBetrag(SetNachkomma(skonto.SkontoBasisbetrag, 4), 4)), "currencyID", waehrungsCode))
+                            .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:BasisAmount", FormatBetrag(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(skonto.SkontoBasisbetrag, 4), 4)), "currencyID", waehrungsCode))
                             .AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:CalculationPercent", FormatBetrag(skonto.SkontoSatz, 2)))
-                            .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ActualDiscountAmount", FormatBetrag(SetNachkomma(skonto.SkontoBetrag, 2), 2)), "currencyID", waehrungsCode))
+                            .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ActualDiscountAmount", FormatBetrag(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(skonto.SkontoBetrag, 2), 2)), "currencyID", waehrungsCode))
                         End With
                     End With
                 Next
             End If
 
             With .AppendChild(doc.CreateElement("ram:SpecifiedTradeSettlementMonetarySummation", nsRam))
-                .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:LineTotalAmount", FormatBetrag(SetNachkomma(Netto, 2), 2)), "currencyID", waehrungsCode))
+                .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:LineTotalAmount", FormatBetrag(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(Netto, 2), 2)), "currencyID", waehrungsCode))
                 ' No code in this method adds to zuschlagSumme or abschlagSumme, so these
                 ' totals are always written as 0.00.
-                .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ChargeTotalAmount", FormatBetrag(SetNachkomma(zuschlagSumme, 2), 2)), "currencyID", waehrungsCode))
-                .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:AllowanceTotalAmount", FormatBetrag(SetNachkomma(abschlagSumme, 2), 2)), "currencyID", waehrungsCode))
-                .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:TaxBasisTotalAmount", FormatBetrag(SetNachkomma(Netto, 2), 2)), "currencyID", waehrungsCode))
-                .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:TaxTotalAmount", FormatBetrag(SetNachkomma(Brutto - Netto, 2), 2)), "currencyID", waehrungsCode))
-                .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:GrandTotalAmount", FormatBetrag(SetNachkomma(Brutto, 2), 2)), "currencyID", waehrungsCode))
+                .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ChargeTotalAmount", FormatBetrag(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(zuschlagSumme, 2), 2)), "currencyID", waehrungsCode))
+                .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:AllowanceTotalAmount", FormatBetrag(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(abschlagSumme, 2), 2)), "currencyID", waehrungsCode))
+                .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:TaxBasisTotalAmount", FormatBetrag(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(Netto, 2), 2)), "currencyID", waehrungsCode))
+                .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:TaxTotalAmount", FormatBetrag(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(Brutto - Netto, 2), 2)), "currencyID", waehrungsCode))
+                .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:GrandTotalAmount", FormatBetrag(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(Brutto, 2), 2)), "currencyID", waehrungsCode))
             End With
         End With
 
@@ -301,7 +301,7 @@ Partial Public Class clsRegieauftrag : Implements INotifyPropertyChanged, IProje
                 ' hierarchy level is flagged to be skipped. Every other element needs a
                 ' non-zero Stueck, a price, and none of the Alternativ, Eventual or Ignorieren
                 ' flags.
-                If Not paketIgnorieren AndAlso Not hierarchieIgnorieren AndAlso element.Zeilentyp <> AuftragPositionsarten.Zwischensumme AndAlso (Not (element.Stueck = 0 OrElse Not element.IsPositionMitPreis() OrElse element.Alternativ OrElse element.Eventual OrElse element.Ignorieren) OrElse element.IsHierarchiestufe) Then
+                If Not paketIgnorieren AndAlso Not hierarchieIgnorieren AndAlso element.Zeilentyp <> Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme AndAlso (Not (element.Stueck = 0 OrElse Not element.IsPositionMitPreis() OrElse element.Alternativ OrElse element.Eventual OrElse element.Ignorieren) OrElse element.IsHierarchiestufe) Then
                     ' For a package marked PaketOhneEinzelartikel only its head line is
                     ' written, and its inner positions are dropped. This relies on
                     ' aktuellesPaket having been set by a package head that came earlier in
@@ -323,13 +323,13 @@ Partial Public Class clsRegieauftrag : Implements INotifyPropertyChanged, IProje
                                     ' A free position keeps its unit price as the gross price.
                                     ' A 100 % allowance "ohne Verrechnung" then brings the net
                                     ' price to 0.
-                                    .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ChargeAmount", FormatBetrag(SetNachkomma(element.ZUGFeRD_EP, 4), 4)), "currencyID", waehrungsCode))
+                                    .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ChargeAmount", FormatBetrag(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(element.ZUGFeRD_EP, 4), 4)), "currencyID", waehrungsCode))
                                     hilfsKnoten = .AppendChild(doc.CreateElement("ram:AppliedTradeAllowanceCharge", nsRam))
                                 End With
                                 hilfsKnoten.AppendChild(doc.CreateElement("ram:ChargeIndicator", nsRam)).AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(doc, "udt:Indicator", "false"))
                                 hilfsKnoten.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:CalculationPercent", FormatBetrag(100, 2)))
-                                clsXMLObjectPropertyConnector.SetAttribute(hilfsKnoten.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:BasisAmount", FormatBetrag(SetNachkomma(element.ZUGFeRD_EPOhneProzentZuAbschlag, 4), 4))), "currencyID", waehrungsCode)
-                                clsXMLObjectPropertyConnector.SetAttribute(hilfsKnoten.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ActualAmount", FormatBetrag(SetNachkomma(element.ZUGFeRD_EPOhneProzentZuAbschlag, 4), 4))), "currencyID", waehrungsCode)
+                                clsXMLObjectPropertyConnector.SetAttribute(hilfsKnoten.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:BasisAmount", FormatBetrag(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(element.ZUGFeRD_EPOhneProzentZuAbschlag, 4), 4))), "currencyID", waehrungsCode)
+                                clsXMLObjectPropertyConnector.SetAttribute(hilfsKnoten.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ActualAmount", FormatBetrag(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(element.ZUGFeRD_EPOhneProzentZuAbschlag, 4), 4))), "currencyID", waehrungsCode)
                                 hilfsKnoten.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:Reason", "ohne Verrechnung"))
                                 With currentNode.AppendChild(doc.CreateElement("ram:NetPriceProductTradePrice", nsRam))
                                     .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ChargeAmount", FormatBetrag(0, 4)), "currencyID", waehrungsCode))
@@ -337,7 +337,7 @@ Partial Public Class clsRegieauftrag : Implements INotifyPropertyChanged, IProje
                                     ' (percent). Other lines are priced per one unit of the
                                     ' ISO unit derived from MengenEinheit, falling back to
                                     ' C62.
-                                    If element.Zeilentyp = AuftragPositionsarten.Prozentposition Then
+                                    If element.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag Then
                                         .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:BasisQuantity", "100.0000"), "unitCode", "P1"))
                                     Else
                                         .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:BasisQuantity", "1.0000"), "unitCode", isoEinheiten.GetISOEinheit(element.MengenEinheit, clsISOMengeneinheiten.ZielSchnittstellen.ZUGFeRD, "C62").ISO_Einheit))
@@ -345,49 +345,49 @@ Partial Public Class clsRegieauftrag : Implements INotifyPropertyChanged, IProje
                                 End With
                             ElseIf element.ZUGFeRD_ProzentZuAbschlag <> 0 AndAlso Not element.IsPaketEnde Then
                                 With currentNode.AppendChild(doc.CreateElement("ram:GrossPriceProductTradePrice", nsRam))
-                                    .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ChargeAmount", FormatBetrag(SetNachkomma(element.ZUGFeRD_EP, 4), 4)), "currencyID", waehrungsCode))
+                                    .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ChargeAmount", FormatBetrag(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(element.ZUGFeRD_EP, 4), 4)), "currencyID", waehrungsCode))
                                     hilfsKnoten = .AppendChild(doc.CreateElement("ram:AppliedTradeAllowanceCharge", nsRam))
                                 End With
                                 hilfsKnoten.AppendChild(doc.CreateElement("ram:ChargeIndicator", nsRam)).AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(doc, "udt:Indicator", CStr(IIf(element.ZUGFeRD_ProzentZuAbschlag > 0, "true", "false"))))
                                 hilfsKnoten.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:CalculationPercent", FormatBetrag(element.ZUGFeRD_ProzentZuAbschlag, 2)))
-                                clsXMLObjectPropertyConnector.SetAttribute(hilfsKnoten.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:BasisAmount", FormatBetrag(SetNachkomma(element.ZUGFeRD_EPOhneProzentZuAbschlag, 4), 4))), "currencyID", waehrungsCode)
-                                clsXMLObjectPropertyConnector.SetAttribute(hilfsKnoten.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ActualAmount", FormatBetrag(SetNachkomma(element.ZUGFeRD_EPProzentZuAbschlagAnteil, 4), 4))), "currencyID", waehrungsCode)
+                                clsXMLObjectPropertyConnector.SetAttribute(hilfsKnoten.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:BasisAmount", FormatBetrag(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(element.ZUGFeRD_EPOhneProzentZuAbschlag, 4), 4))), "currencyID", waehrungsCode)
+                                clsXMLObjectPropertyConnector.SetAttribute(hilfsKnoten.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ActualAmount", FormatBetrag(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(element.ZUGFeRD_EPProzentZuAbschlagAnteil, 4), 4))), "currencyID", waehrungsCode)
                                 With currentNode.AppendChild(doc.CreateElement("ram:NetPriceProductTradePrice", nsRam))
-                                    .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ChargeAmount", FormatBetrag(SetNachkomma(element.ZUGFeRD_EP, 4), 4)), "currencyID", waehrungsCode))
-                                    If element.Zeilentyp = AuftragPositionsarten.Prozentposition Then
+                                    .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ChargeAmount", FormatBetrag(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(element.ZUGFeRD_EP, 4), 4)), "currencyID", waehrungsCode))
+                                    If element.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag Then
                                         .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:BasisQuantity", "100.0000"), "unitCode", "P1"))
                                     Else
                                         .AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:BasisQuantity", "1.0000"), "unitCode", isoEinheiten.GetISOEinheit(element.MengenEinheit, clsISOMengeneinheiten.ZielSchnittstellen.ZUGFeRD, "C62").ISO_Einheit))
                                     End If
                                 End With
                             Else
-                                If element.Zeilentyp = AuftragPositionsarten.Prozentposition Then
+                                If element.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag Then
                                     hilfsKnoten = doc.CreateElement("ram:GrossPriceProductTradePrice", nsRam)
                                     ' hilfsKnoten is reassigned to the ChargeAmount child, so
                                     ' the price element itself is reached through ParentNode.
                                     ' Gross price must be appended before net price, because
                                     ' that is the order the schema expects.
-                                    hilfsKnoten = hilfsKnoten.AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ChargeAmount", FormatBetrag(SetNachkomma(element.ZUGFeRD_EP, 4), 4)), "currencyID", waehrungsCode))
+                                    hilfsKnoten = hilfsKnoten.AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ChargeAmount", FormatBetrag(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(element.ZUGFeRD_EP, 4), 4)), "currencyID", waehrungsCode))
                                     currentNode.AppendChild(hilfsKnoten.ParentNode)
                                     hilfsKnoten.ParentNode.AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:BasisQuantity", "100.0000"), "unitCode", "P1"))
                                     hilfsKnoten = doc.CreateElement("ram:NetPriceProductTradePrice", nsRam)
-                                    hilfsKnoten = hilfsKnoten.AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ChargeAmount", FormatBetrag(SetNachkomma(element.ZUGFeRD_EP, 4), 4)), "currencyID", waehrungsCode))
+                                    hilfsKnoten = hilfsKnoten.AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ChargeAmount", FormatBetrag(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(element.ZUGFeRD_EP, 4), 4)), "currencyID", waehrungsCode))
                                     currentNode.AppendChild(hilfsKnoten.ParentNode)
                                     hilfsKnoten.ParentNode.AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:BasisQuantity", "100.0000"), "unitCode", "P1"))
                                 Else
                                     hilfsKnoten = doc.CreateElement("ram:GrossPriceProductTradePrice", nsRam)
-                                    hilfsKnoten = hilfsKnoten.AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ChargeAmount", FormatBetrag(SetNachkomma(element.ZUGFeRD_EP, 4), 4)), "currencyID", waehrungsCode))
+                                    hilfsKnoten = hilfsKnoten.AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ChargeAmount", FormatBetrag(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(element.ZUGFeRD_EP, 4), 4)), "currencyID", waehrungsCode))
                                     currentNode.AppendChild(hilfsKnoten.ParentNode)
                                     hilfsKnoten.ParentNode.AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:BasisQuantity", "1.0000"), "unitCode", isoEinheiten.GetISOEinheit(element.MengenEinheit, clsISOMengeneinheiten.ZielSchnittstellen.ZUGFeRD, "C62").ISO_Einheit))
                                     hilfsKnoten = doc.CreateElement("ram:NetPriceProductTradePrice", nsRam)
-                                    hilfsKnoten = hilfsKnoten.AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ChargeAmount", FormatBetrag(SetNachkomma(element.ZUGFeRD_EP, 4), 4)), "currencyID", waehrungsCode))
+                                    hilfsKnoten = hilfsKnoten.AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:ChargeAmount", FormatBetrag(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(element.ZUGFeRD_EP, 4), 4)), "currencyID", waehrungsCode))
                                     hilfsKnoten.ParentNode.AppendChild(clsXMLObjectPropertyConnector.SetAttribute(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:BasisQuantity", "1.0000"), "unitCode", isoEinheiten.GetISOEinheit(element.MengenEinheit, clsISOMengeneinheiten.ZielSchnittstellen.ZUGFeRD, "C62").ISO_Einheit))
                                     currentNode.AppendChild(hilfsKnoten.ParentNode)
                                 End If
                             End If
 
                             currentNode = positionKnoten.AppendChild(doc.CreateElement("ram:SpecifiedSupplyChainTradeDelivery", nsRam))
-                            If element.Zeilentyp = AuftragPositionsarten.Prozentposition Then
+                            If element.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag Then
                                 clsXMLObjectPropertyConnector.SetAttribute(currentNode.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:BilledQuantity", FormatBetrag(vorzeichen * element.ZUGFeRD_Menge, 4))), "unitCode", masseinheiten.GetZUGFeRDMasseinheit("%"))
                             Else
                                 ' The billed quantity unit comes from Einheit through a

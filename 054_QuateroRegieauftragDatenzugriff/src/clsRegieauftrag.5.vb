@@ -141,7 +141,7 @@ Partial Public Class clsRegieauftrag
     End Function
 
     Public Sub AddToZUGFeRD2_1_Document(ByVal DestDoc As XmlDocument, ByVal SkontoBeträge As List(Of clsSkontoTeilbetrag), ByVal ALeistungsdatum As Date?, ByVal _XRechnungErstellen As Boolean, ByVal PDFDateiname As String) _
-    Implements IZUGFeRDErzeugung.AddToZUGFeRD2_1_Document
+
         Dim objAdr As clsRegieAdresse = LoadAdresse(1),
             RootNode As XmlNode = DestDoc.FirstChild,
             nsRamstring As String,
@@ -196,7 +196,7 @@ Partial Public Class clsRegieauftrag
             tmpnode3.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(DestDoc, "ram:TypeCode", "916"))
             tmpnode3.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(DestDoc, "ram:Name", str))
 
-            nodeTmp = tmpnode3.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(DestDoc, "ram:AttachmentBinaryObject", Convert.ToBase64String(System.IO.File.ReadAllBytes(PDFDateiname))))
+            nodeTmp = tmpnode3.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(DestDoc, "ram:AttachmentBinaryObject", System.Convert.ToBase64String(System.IO.File.ReadAllBytes(PDFDateiname))))
             clsXMLObjectPropertyConnector.SetAttribute(nodeTmp, "mimeCode", "application/pdf")
             clsXMLObjectPropertyConnector.SetAttribute(nodeTmp, "filename", UtilDienst.GetFileName(PDFDateiname))
 
@@ -252,7 +252,7 @@ Partial Public Class clsRegieauftrag
         ' The buyer is always invoice address 1.
         BuyerTradeParty.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(DestDoc, "ram:ID", Adresse1.Nummer))
         BuyerTradeParty.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(DestDoc, "ram:Name", Adresse1.Name1))
-        Adresse1.AddToZUGFeRDDocument(BuyerTradeParty, IZUGFeRDErzeugung.Variante.ZUGFeRD2_1_0)
+        Adresse1.AddToZUGFeRDDocument(BuyerTradeParty, IZUGFeRDErzeugung.Variante.ZUGFeRD2_1)
 
         Dim objAdr3 As clsRegieAdresse
         objAdr3 = ZUGFeRD_ShipToAdresse()
@@ -268,7 +268,7 @@ Partial Public Class clsRegieauftrag
 
             shipToTradeParty.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(DestDoc, "ram:ID", objAdr3.Nummer))
             shipToTradeParty.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(DestDoc, "ram:Name", shipToTradePartyString))
-            objAdr3.AddToZUGFeRDDocument(shipToTradeParty, IZUGFeRDErzeugung.Variante.ZUGFeRD2_1_0)
+            objAdr3.AddToZUGFeRDDocument(shipToTradeParty, IZUGFeRDErzeugung.Variante.ZUGFeRD2_1)
         End If
         ' The delivery date is written only when set and later than the date given on the
         ' line, as eight digits with format code 102.
@@ -288,10 +288,10 @@ Partial Public Class clsRegieauftrag
     ''' <summary>
     ''' The base implementation does nothing. SetProjektAuswahllisteReload only raises the flag.
     ''' </summary>
-    Public Overridable Sub ProjektAuswahllisteReload() Implements IProjektRegieVorgang.ProjektAuswahlListeReload
+    Public Overridable Sub ProjektAuswahllisteReload()
     End Sub
 
-    Public Sub SetProjektAuswahllisteReload() Implements IProjektRegieVorgang.SetProjektAuswahllisteReload
+    Public Sub SetProjektAuswahllisteReload()
         blnProjektAuswahllisteReload = True
     End Sub
 
@@ -375,7 +375,7 @@ Partial Public Class clsRegieauftrag
 #Region "Init-Eigenschaften"
 
 
-    Public Property AdressenSofortLaden As Boolean
+    Public Property AdressenSofortLaden As Boolean = True
     Public Property ArtikelOhneLohnMinutenUebernehmen As Boolean
 
 #End Region
@@ -416,7 +416,7 @@ Partial Public Class clsRegieauftrag
         Return tmpHändler
     End Function
 
-    Public Property AnzeigeSuchHaendler As String Implements IProjektRegieVorgang.AnzeigeSuchHaendler
+    Public Property AnzeigeSuchHaendler As String
         Get
             Try
                 ' "ALL" shows only the text, without a code prefix. Any error yields an empty
@@ -451,7 +451,7 @@ Partial Public Class clsRegieauftrag
     ''' </summary>
     ''' <param name="AuftragStatusNeu"></param>
     ''' <remarks></remarks>
-    Public Sub AuftragStatusUpdate(ByVal AuftragStatusAlt As TypAuftragStatus, ByVal AuftragStatusNeu As TypAuftragStatus) Implements IProjektRegieVorgang.AuftragStatusUpdate
+    Public Sub AuftragStatusUpdate(ByVal AuftragStatusAlt As TypAuftragStatus, ByVal AuftragStatusNeu As TypAuftragStatus)
         ' Exceptions from event handlers are swallowed and only printed to the debug output.
         Try
             ' Set before the event is raised and before Wechselkurs is announced.
@@ -464,7 +464,7 @@ Partial Public Class clsRegieauftrag
         End Try
     End Sub
 
-    Public Property AuftragStatus As TypAuftragStatus Implements IProjektRegieVorgang.AuftragStatus
+    Public Property AuftragStatus As TypAuftragStatus
         Get
             Return RegieDaten.Art
         End Get

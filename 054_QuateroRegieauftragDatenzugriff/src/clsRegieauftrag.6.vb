@@ -66,23 +66,23 @@ Partial Public Class clsRegieauftrag
     Public ReadOnly Property AuftragStatus_DruckFormNummer As TypAuftragStatus
         Get
             Select Case AuftragStatus
-                Case TypAuftragStatus.Angebot
+                Case TypAuftragStatus.RegieAngebot
                     Return 20
-                Case TypAuftragStatus.Arbeitsauftrag
+                Case TypAuftragStatus.RegieArbeitsauftrag
                     Return 140
-                Case TypAuftragStatus.Auftrag
+                Case TypAuftragStatus.RegieAuftrag
                     Return 40
-                Case TypAuftragStatus.Gutschrift
+                Case TypAuftragStatus.RegieGutschrift
                     Return 80
-                Case TypAuftragStatus.Lieferschein
+                Case TypAuftragStatus.RegieLieferschein
                     Return 50
-                Case TypAuftragStatus.Rechnung
+                Case TypAuftragStatus.RegieRechnung
                     Return 100
-                Case TypAuftragStatus.Sammelrechnung
+                Case TypAuftragStatus.RegieSammelrechnung
                     Return 110
-                Case TypAuftragStatus.Wartungsauftrag
+                Case TypAuftragStatus.RegieWartungsauftrag
                     Return 150
-                Case TypAuftragStatus.Wartungsrechnung
+                Case TypAuftragStatus.RegieWartungsrechnung
                     Return 120
                 Case Else
                     Return 20
@@ -123,14 +123,14 @@ Partial Public Class clsRegieauftrag
             ' The number is only exposed while the order is a delivery note. Under any other
             ' status the getter returns "" and the setter discards the value, but the change is
             ' still announced.
-            If AuftragStatus = TypAuftragStatus.Lieferschein Then
+            If AuftragStatus = TypAuftragStatus.RegieLieferschein Then
                 Return RegieDaten.LieferscheinNummer
             Else
                 Return ""
             End If
         End Get
         Set(value As String)
-            If AuftragStatus = TypAuftragStatus.Lieferschein Then
+            If AuftragStatus = TypAuftragStatus.RegieLieferschein Then
                 RegieDaten.LieferscheinNummer = value
                 ' Keeps SonstKey in step with the number that was just written.
                 SonstKey = value
@@ -142,14 +142,14 @@ Partial Public Class clsRegieauftrag
     Public Property AktGutschriftNr As String
         Get
             ' Same rule as AktLieferscheinNr, but for credit notes.
-            If AuftragStatus = TypAuftragStatus.Gutschrift Then
+            If AuftragStatus = TypAuftragStatus.RegieGutschrift Then
                 Return RegieDaten.GutschriftsNummer
             Else
                 Return ""
             End If
         End Get
         Set(value As String)
-            If AuftragStatus = TypAuftragStatus.Gutschrift Then
+            If AuftragStatus = TypAuftragStatus.RegieGutschrift Then
                 RegieDaten.GutschriftsNummer = value
                 SonstKey = value
             End If
@@ -564,42 +564,42 @@ Partial Public Class clsRegieauftrag
 
         Get
             Select Case AuftragStatus
-                Case TypAuftragStatus.Angebot
+                Case TypAuftragStatus.RegieAngebot
                     Return RegieDaten.AngebotsNummer.ToString
-                Case TypAuftragStatus.Arbeitsauftrag
+                Case TypAuftragStatus.RegieArbeitsauftrag
                     Return RegieDaten.ArbeitsAuftragsNummer.ToString
-                Case TypAuftragStatus.Auftrag
+                Case TypAuftragStatus.RegieAuftrag
                     Return RegieDaten.AuftragsNummer.ToString
-                Case TypAuftragStatus.Rechnung
+                Case TypAuftragStatus.RegieRechnung
                     Return RegieDaten.RechnungNummer.ToString
-                Case TypAuftragStatus.Gutschrift
+                Case TypAuftragStatus.RegieGutschrift
                     Return RegieDaten.GutschriftsNummer.ToString
-                Case TypAuftragStatus.Lieferschein
+                Case TypAuftragStatus.RegieLieferschein
                     Return RegieDaten.LieferscheinNummer.ToString
-                Case TypAuftragStatus.Wartungsauftrag
+                Case TypAuftragStatus.RegieWartungsauftrag
                     Return RegieDaten.WartungsAuftragsNummer.ToString
-                Case TypAuftragStatus.Wartungsrechnung
+                Case TypAuftragStatus.RegieWartungsrechnung
                     Return RegieDaten.RechnungNummer.ToString
             End Select
             Return ""
         End Get
         Set(value As String)
             Select Case AuftragStatus
-                Case TypAuftragStatus.Angebot
+                Case TypAuftragStatus.RegieAngebot
                     RegieDaten.AngebotsNummer = value
-                Case TypAuftragStatus.Arbeitsauftrag
+                Case TypAuftragStatus.RegieArbeitsauftrag
                     RegieDaten.ArbeitsAuftragsNummer = value
-                Case TypAuftragStatus.Auftrag
+                Case TypAuftragStatus.RegieAuftrag
                     RegieDaten.AuftragsNummer = value
-                Case TypAuftragStatus.Rechnung
+                Case TypAuftragStatus.RegieRechnung
                     RegieDaten.RechnungNummer = value
-                Case TypAuftragStatus.Gutschrift
+                Case TypAuftragStatus.RegieGutschrift
                     RegieDaten.GutschriftsNummer = value
-                Case TypAuftragStatus.Lieferschein
+                Case TypAuftragStatus.RegieLieferschein
                     RegieDaten.LieferscheinNummer = value
-                Case TypAuftragStatus.Wartungsauftrag
+                Case TypAuftragStatus.RegieWartungsauftrag
                     RegieDaten.WartungsAuftragsNummer = value
-                Case TypAuftragStatus.Wartungsrechnung
+                Case TypAuftragStatus.RegieWartungsrechnung
                     RegieDaten.RechnungNummer = value
             End Select
             ' Only AnzeigeSonstKey is announced here, not the specific number property that was
@@ -608,7 +608,7 @@ Partial Public Class clsRegieauftrag
         End Set
     End Property
 
-    Public Property SonstKey As String
+    Public Property SonstKey As String Implements IProjektRegieVorgang.SonstKey
         Get
             Return AnzeigeSonstKey
         End Get

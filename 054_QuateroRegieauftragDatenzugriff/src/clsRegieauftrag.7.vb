@@ -15,12 +15,10 @@ Partial Public Class clsRegieauftrag
     Private intAbgerechnetMitAuftragStatus As Integer = 0
     Private blnInterneBemerkungAnzeigen As Boolean = False
     Private blnProjektAuswahllisteReload As Boolean = False
-    Public VorgangArt As Integer = 0
-    Public AdressenSofortLaden As Boolean = True
 
 #Region "Eigenschaften Positionskopf"
 
-    Public Property OZMASKE As String
+    Public Property OZMASKE As String Implements IProjektRegieVorgang.OZMaske
         Get
             ' An empty stored mask falls back to "11PPPP".
             If RegieDaten.Row.OZMASKE = "" Then
@@ -46,7 +44,7 @@ Partial Public Class clsRegieauftrag
         End Set
     End Property
 
-    Public Property StartOZ As String
+    Public Property StartOZ As String Implements IProjektRegieVorgang.StartOZ
         Get
             Return RegieDaten.Row.StartOZ
         End Get
@@ -98,10 +96,10 @@ Partial Public Class clsRegieauftrag
     ''' </summary>
     ''' <param name="AdrArt">Adressenart</param>
     ''' <param name="AdrNummer">Kundennummer</param>
-    Public Overridable Overloads Function LoadAdresse(ByVal AdrArt As Integer, ByVal AdrNummer As Integer) As clsBaseAdresse Implements IProjektRegieVorgang.LoadAdresse
+    Public Overridable Overloads Function LoadAdresse(ByVal AdrArt As Integer, ByVal AdrNummer As Integer) As clsBaseAdresse
         Return CreateAdressObject(AdrArt)
     End Function
-    Public Overridable Overloads Function LoadAdresse(ByVal AdrArt As Integer) As clsBaseAdresse Implements IProjektRegieVorgang.LoadAdresse
+    Public Overridable Overloads Function LoadAdresse(ByVal AdrArt As Integer) As clsBaseAdresse
         Return CreateAdressObject(AdrArt)
     End Function
 
@@ -192,7 +190,7 @@ Partial Public Class clsRegieauftrag
 
 #Region "Zuschlaggruppe"
 
-    Public ReadOnly Property ZuschlagGruppen As clsBaseZuschlaggruppenCollection Implements IProjektRegieVorgang.ZuschlagGruppen
+    Public ReadOnly Property ZuschlagGruppen As clsBaseZuschlaggruppenCollection
         Get
             If objZuschlagGruppen Is Nothing Then
                 objZuschlagGruppen = New clsBaseZuschlaggruppenCollection
@@ -232,7 +230,7 @@ Partial Public Class clsRegieauftrag
 #Region "Eigene ProertyChanged-Routine fürs Binden"
     Private Event CallPropertyChanged As System.ComponentModel.PropertyChangedEventHandler Implements System.ComponentModel.INotifyPropertyChanged.PropertyChanged
 
-    Public Sub PropertyChanged(ByVal Name As String) Implements IProjektRegieVorgang.PropertyChanged
+    Public Sub PropertyChanged(ByVal Name As String)
 
         ' Bound controls are notified before LetzteAenderung is touched.
         RaiseEvent CallPropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs(Name))
@@ -373,7 +371,7 @@ Partial Public Class clsRegieauftrag
             objTmpPos = New clsKleinteilElementeCollection(Me, False, Nothing, Nothing)
             ' A new appointment collection always starts with a Kommission line tied to that
             ' appointment.
-            Dim objKommissionPos As New clsKleinteilElementeEntity(objTmpPos, Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Kommission, False)
+            Dim objKommissionPos As New clsKleinteilElementeEntity(objTmpPos, Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Textbaustein, False)
             objKommissionPos.TerminLfdNr = AnzeigeFürTermin.LfdNr
 
 
@@ -471,7 +469,7 @@ Partial Public Class clsRegieauftrag
     ''' <summary>
     ''' Routine, die den aktuellen Wert des Dateninhaltes sichert und über ReadOnly für SaveChanges bereit hält
     ''' </summary>
-    Public Sub SaveCurrentRow() Implements ICheckAufFremdUpdate.SaveCurrentRow
+    Public Sub SaveCurrentRow()
         If objColOrigWerte Is Nothing Then
             objColOrigWerte = GetCurrentWerteCollection()
         End If
@@ -508,7 +506,7 @@ Partial Public Class clsRegieauftrag
     ''' <summary>
     ''' Speichert die Änderung in Regiedaten unabhängig von der sperre und der Zugehörigkeit
     ''' </summary>
-    Public Sub SaveChanges() Implements ICheckAufFremdUpdate.SaveChanges
+    Public Sub SaveChanges() Implements IProjektRegieVorgang.SaveChanges
         Dim myTA As New Quatero.Regieauftrag.Datenzugriff.tblKleinteilKopfTableAdapters.KleinteilKopfTableAdapter
 
         'Projektbezogene Änderungen sofort in Projekte durchführen

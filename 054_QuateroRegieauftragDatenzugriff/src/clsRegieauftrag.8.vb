@@ -35,7 +35,7 @@ Partial Public Class clsRegieauftrag
     ''' highest existing item number, e.g. max 7 gives 8, and no items gives 1. Wert must hold
     ''' integer text or the conversion throws.
     ''' </summary>
-    Public Function GetNeuenLfdZähler() As Integer
+    Public Function GetNeuenLfdZähler() As Integer Implements IProjektRegieVorgang.GetNeuenLfdZähler
         Dim Tabelle As tblKleinteil_SonstDaten.Kleinteil_SonstDatenDataTable
         Dim Row As tblKleinteil_SonstDaten.Kleinteil_SonstDatenRow
         Dim MaxNummer As Nullable(Of Integer)
@@ -61,10 +61,10 @@ Partial Public Class clsRegieauftrag
         End If
         ' The value is incremented before the update, so the stored value always equals the
         ' returned one.
-        Row.Wert = CStr(Convert.ToInt32(Row.Wert) + 1)
+        Row.Wert = CStr(System.Convert.ToInt32(Row.Wert) + 1)
         TableAdapter.Update(Tabelle)
         TableAdapter = Nothing
-        Return Convert.ToInt32(Row.Wert)
+        Return System.Convert.ToInt32(Row.Wert)
     End Function
 
     ''' <summary>
@@ -174,7 +174,7 @@ Partial Public Class clsRegieauftrag
     ''' Colours are read from the registry and the Vorgaben table once per instance and then cached.
     ''' Slots 10 and 11 hold the form background; 11 is set only when the gradient setting is on.
     ''' </summary>
-    Function GetAnzeigeFarbe(Zeilentyp As AuftragPositionsarten) As System.Windows.Media.Color Implements IProjektRegieVorgang.GetAnzeigeFarbe
+    Function GetAnzeigeFarbe(Zeilentyp As Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten) As System.Windows.Media.Color
         If Not blnFarbenGelesen Then
             Dim iDefaultColor As Integer
             If RegistryBool.GetSetting(RegistrySection.EvrovanRegie, "FormularHinergrundFarbverlauf", False) Then
@@ -225,25 +225,25 @@ Partial Public Class clsRegieauftrag
         End If
 
         Select Case Zeilentyp
-            Case AuftragPositionsarten.Arbeitszeit
+            Case Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Z_HStufe1
                 Return objAnzeigeFarben(5)
-            Case AuftragPositionsarten.Lohnkosten
+            Case Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Z_HStufe2
                 Return objAnzeigeFarben(6)
-            Case AuftragPositionsarten.AbfahrtLf
+            Case Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Z_HStufe3
                 Return objAnzeigeFarben(7)
-            Case AuftragPositionsarten.Fahrtkosten
+            Case Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Z_HStufe4
                 Return objAnzeigeFarben(8)
-            Case AuftragPositionsarten.Sonderleistung
+            Case Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Sonderleistung
                 Return objAnzeigeFarben(2)
-            Case AuftragPositionsarten.Stundenlohn
+            Case Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_StundenLohn
                 Return objAnzeigeFarben(3)
             ' Surcharges and discounts share one colour; notes are always light gray, and unmapped
             ' row types are transparent.
-            Case AuftragPositionsarten.Zuschlag, AuftragPositionsarten.Rabatt
+            Case Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag, Quatero.ProjektRegieauftrag.Basis.AuftragPositionsarten.Rabatt
                 Return objAnzeigeFarben(4)
-            Case AuftragPositionsarten.Bemerkungen
+            Case Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Textbaustein
                 Return Colors.LightGray
-            Case AuftragPositionsarten.Arbeitswert
+            Case Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Arbeitswert
                 Return objAnzeigeFarben(12)
             Case Else
                 Return Colors.Transparent
@@ -281,7 +281,7 @@ Partial Public Class clsRegieauftrag
         End Set
     End Property
 
-    Public Property RechnungGedruckt As Boolean Implements IProjektRegieVorgang.RechnungGedruckt
+    Public Property RechnungGedruckt As Boolean
         Get
             Return objRegieDaten.RG_Gedruckt
         End Get
@@ -291,34 +291,34 @@ Partial Public Class clsRegieauftrag
         End Set
     End Property
 
-    Public Property RechnungMitMehrwertsteuer As Boolean Implements IProjektRegieVorgang.RechnungMitMehrwertsteuer
+    Public Property RechnungMitMehrwertsteuer As Boolean
         Get
             ' The three VAT flags share one MWST field, so exactly one of them reads True.
-            Return MWST = ProMa_MWST.Mehrwertsteuer
+            Return MWST = Quatero.Basis.evrovanProjektauftrag.TypMWSTArt.RechnungMitMehrwertsteuer
         End Get
         Set(value As Boolean)
             ' The setter ignores value; assigning True or False both select Mehrwertsteuer. The
             ' same holds for the two setters below.
-            MWST = ProMa_MWST.Mehrwertsteuer
+            MWST = Quatero.Basis.evrovanProjektauftrag.TypMWSTArt.RechnungMitMehrwertsteuer
         End Set
     End Property
 
 
-    Public Property RechnungOhneMehrwertsteuer As Boolean Implements IProjektRegieVorgang.RechnungOhneMehrwertsteuer
+    Public Property RechnungOhneMehrwertsteuer As Boolean
         Get
-            Return MWST = ProMa_MWST.Keine
+            Return MWST = Quatero.Basis.evrovanProjektauftrag.TypMWSTArt.RechnungOhneMehrwertsteuer
         End Get
         Set(value As Boolean)
-            MWST = ProMa_MWST.Keine
+            MWST = Quatero.Basis.evrovanProjektauftrag.TypMWSTArt.RechnungOhneMehrwertsteuer
         End Set
     End Property
 
-    Public Property RechnungInclMehrwertsteuer As Boolean Implements IProjektRegieVorgang.RechnungInclMehrwertsteuer
+    Public Property RechnungInclMehrwertsteuer As Boolean
         Get
-            Return MWST = ProMa_MWST.Reseverse
+            Return MWST = Quatero.Basis.evrovanProjektauftrag.TypMWSTArt.RechnungInclMehrwertsteuer
         End Get
         Set(value As Boolean)
-            MWST = ProMa_MWST.Reseverse
+            MWST = Quatero.Basis.evrovanProjektauftrag.TypMWSTArt.RechnungInclMehrwertsteuer
         End Set
     End Property
 
@@ -327,7 +327,7 @@ Partial Public Class clsRegieauftrag
     ''' mode the price is already gross. Throws when no VAT mode applies and RechnungParagraph13 is
     ''' false.
     ''' </summary>
-    Public Function BerechneBruttopreis(APreis As Double) As Double Implements IProjektRegieVorgang.BerechneBruttopreis
+    Public Function BerechneBruttopreis(APreis As Double) As Double
         If RechnungInclMehrwertsteuer Then
             Return APreis
         ElseIf RechnungMitMehrwertsteuer Then
@@ -343,7 +343,7 @@ Partial Public Class clsRegieauftrag
     ''' In the inclusive mode the price is divided back, e.g. 100 at 19 % gives 84.03. Because both
     ''' directions round to 2 decimals, net to gross to net need not return the starting value.
     ''' </summary>
-    Public Function BerechneNettopreis(APreis As Double) As Double Implements IProjektRegieVorgang.BerechneNettopreis
+    Public Function BerechneNettopreis(APreis As Double) As Double
         If RechnungInclMehrwertsteuer Then
             Return UtilDouble.SetNachkomma(APreis / (1 + UST / 100), 2)
         ElseIf RechnungMitMehrwertsteuer Then
@@ -360,7 +360,7 @@ Partial Public Class clsRegieauftrag
     ''' example, the 15th plus 10 days gives the 25th, but in month-end mode a 31-day month gives
     ''' the 10th of the next month.
     ''' </summary>
-    Public Function SkontoZielDatum(Druckdatum As Date) As Date Implements IProjektRegieVorgang.SkontoZielDatum
+    Public Function SkontoZielDatum(Druckdatum As Date) As Date
         If SkontozielZuMonatsende Then
             Return DateAdd(DateInterval.Day, Skontoziel, UtilDate.GetMonatsende(Druckdatum))
         Else
@@ -371,7 +371,7 @@ Partial Public Class clsRegieauftrag
     ''' <summary>
     ''' The parameters are not used; all items are returned for every status.
     ''' </summary>
-    Property PositionenZuStatus(AuftragStatus As Integer, SonstKey As String, ImHintergrundKalkulieren As Boolean) Implements IProjektRegieVorgang.PositionenZuStatus
+    Default Property PositionenZuStatus(AuftragStatus As Integer, SonstKey As String, ImHintergrundKalkulieren As Boolean) Implements IProjektRegieVorgang.PositionenZuStatus
         Get
             Return Positionen
         End Get
@@ -541,7 +541,7 @@ Partial Public Class clsRegieauftrag
     ''' Double, String, Byte, Int32 and Boolean properties are announced; dates, decimals, nullables
     ''' and objects get no notification.
     ''' </summary>
-    Public Overridable Sub NotifyAllPropertiesChanged() Implements ICheckAufFremdUpdate.NotifyAllPropertiesChanged
+    Public Overridable Sub NotifyAllPropertiesChanged()
         Dim type As Type = Me.GetType()
         Dim props() As System.Reflection.PropertyInfo = type.GetProperties()
         For Each prop As Reflection.PropertyInfo In props

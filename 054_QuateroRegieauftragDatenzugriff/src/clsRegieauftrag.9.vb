@@ -220,7 +220,7 @@ Partial Public Class clsRegieauftrag
 
         ' 15.01.04
         ' Aufruf im neuen Kopierauftrag
-        If AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.Arbeitsauftrag OrElse AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.Wartungsauftrag Then
+        If AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.RegieArbeitsauftrag OrElse AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.RegieWartungsauftrag Then
             ' This runs even when typAdr is Nothing. It reads AuftragNr and the equipment and
             ' customer keys from RegieDaten, so those must be set before the call.
             RegieInfoTexteUpdate()
@@ -418,7 +418,7 @@ ErrKlärung:
         Resume Next
     End Sub
 
-    Public Sub NeuenSonstKeyVergeben(FuerStatus As TypAuftragStatus, Optional LogAufrufManuell As Boolean = False)
+    Public Sub NeuenSonstKeyVergeben(FuerStatus As Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus, Optional LogAufrufManuell As Boolean = False)
 
         Dim objNK As Quatero.Basis.Nummernkreise = Nothing
         ' With no number range for this status, nothing is assigned and no change is
@@ -428,28 +428,28 @@ ErrKlärung:
             ' Cleared before any NeueNummer is read in the cases below.
             objNK.NurVorschlag = False
             Select Case FuerStatus
-                Case Angebot
+                Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieAngebot
                     Me.AngebotNr = objNK.NeueNummer
                     ' The log entry uses the current AuftragStatus, not FuerStatus.
                     If LogAufrufManuell Then LogSonstKeyÄnderung(ProgLog.EvrovanModul.evrovanManuellerAufruf, Me.AuftragStatus, Me.AuftragNr, Me.AngebotNr, "")
                 Case evrovanProjektauftrag.TypAuftragStatus.Regieauftrag
                     Me.AuftragsNummer = objNK.NeueNummer
                     If LogAufrufManuell Then LogSonstKeyÄnderung(ProgLog.EvrovanModul.evrovanManuellerAufruf, Me.AuftragStatus, Me.AuftragNr, Me.AuftragsNummer, "")
-                Case evrovanProjektauftrag.TypAuftragStatus.Lieferschein
+                Case evrovanProjektauftrag.TypAuftragStatus.RegieLieferschein
                     Me.LieferscheinNr = objNK.NeueNummer
                     If LogAufrufManuell Then LogSonstKeyÄnderung(ProgLog.EvrovanModul.evrovanManuellerAufruf, Me.AuftragStatus, Me.AuftragNr, Me.LieferscheinNr, "")
-                Case evrovanProjektauftrag.TypAuftragStatus.Gutschrift
+                Case evrovanProjektauftrag.TypAuftragStatus.RegieGutschrift
                     Me.GutschriftNr = objNK.NeueNummer
                     If LogAufrufManuell Then LogSonstKeyÄnderung(ProgLog.EvrovanModul.evrovanManuellerAufruf, Me.AuftragStatus, Me.AuftragNr, Me.GutschriftNr, "")
                 ' Partial invoices, invoices and maintenance credit notes all share
                 ' RechnungNr.
-                Case evrovanProjektauftrag.TypAuftragStatus.Teilrechnung, evrovanProjektauftrag.TypAuftragStatus.Rechnung, evrovanProjektauftrag.TypAuftragStatus.Wartungsgutschrift
+                Case evrovanProjektauftrag.TypAuftragStatus.Teilrechnung, evrovanProjektauftrag.TypAuftragStatus.RegieRechnung, evrovanProjektauftrag.TypAuftragStatus.Wartungsgutschrift
                     Me.RechnungNr = objNK.NeueNummer
                     If LogAufrufManuell Then LogSonstKeyÄnderung(ProgLog.EvrovanModul.evrovanManuellerAufruf, Me.AuftragStatus, Me.AuftragNr, Me.RechnungNr, "")
-                Case evrovanProjektauftrag.TypAuftragStatus.Arbeitsauftrag
+                Case evrovanProjektauftrag.TypAuftragStatus.RegieArbeitsauftrag
                     Me.ArbeitsauftragNr = objNK.NeueNummer
                     If LogAufrufManuell Then LogSonstKeyÄnderung(ProgLog.EvrovanModul.evrovanManuellerAufruf, Me.AuftragStatus, Me.AuftragNr, Me.ArbeitsauftragNr, "")
-                Case evrovanProjektauftrag.TypAuftragStatus.Wartungsauftrag
+                Case evrovanProjektauftrag.TypAuftragStatus.RegieWartungsauftrag
                     Me.WartungsauftragNr = objNK.NeueNummer
                     If LogAufrufManuell Then LogSonstKeyÄnderung(ProgLog.EvrovanModul.evrovanManuellerAufruf, Me.AuftragStatus, Me.AuftragNr, Me.WartungsauftragNr, "")
             End Select

@@ -111,17 +111,17 @@ Partial Public Class clsRegieauftrag
             Me.PropertyChanged("IDBankverbindung")
         End Set
     End Property
-    Public ReadOnly Property AuftragFilesPfad() As String Implements IProjektRegieVorgang.AuftragFilesPfad
+    Public ReadOnly Property AuftragFilesPfad() As String
         Get
             Return clsVorgaben.GetRegieFilesPfad(Me.AuftragNr)
         End Get
     End Property
-    Public ReadOnly Property BearbeitungErlaubt() As Boolean Implements ICheckAufFremdUpdate.BearbeitungErlaubt
+    Public ReadOnly Property BearbeitungErlaubt() As Boolean
         Get
             Return Not Me.BearbeitungGesperrt
         End Get
     End Property
-    Public Overridable Property BearbeitungGesperrt() As Boolean Implements ICheckAufFremdUpdate.BearbeitungGesperrt
+    Public Overridable Property BearbeitungGesperrt() As Boolean
         Get
             ' The order counts as locked when the explicit flag is set or when it was billed
             ' with a project order. The setter changes only the flag, so setting False does
@@ -136,7 +136,7 @@ Partial Public Class clsRegieauftrag
             Me.PropertyChanged("BearbeitungErlaubt")
         End Set
     End Property
-    Public ReadOnly Property Sperrgrund() As String Implements ICheckAufFremdUpdate.Sperrgrund
+    Public ReadOnly Property Sperrgrund() As String
         Get
             ' A locked order can still return an empty reason when neither GoBD nor project
             ' billing applies. Both reasons are joined with ", ".
@@ -156,7 +156,7 @@ Partial Public Class clsRegieauftrag
     ''' <summary>
     ''' Rückgabe ob das Hinzufügen von Positionen erlaubt ist
     ''' </summary>
-    Public ReadOnly Property AllowAddPositionen() As Boolean Implements ICheckAufFremdUpdate.AllowAddPositionen
+    Public ReadOnly Property AllowAddPositionen() As Boolean
         Get
             ' Adding and deleting positions checks only the explicit flag. Billing with a
             ' project order does not block it here, unlike BearbeitungGesperrt.
@@ -166,13 +166,13 @@ Partial Public Class clsRegieauftrag
     ''' <summary>
     ''' Rückgabe ob das Löschen Positionen erlaubt ist
     ''' </summary>
-    Public ReadOnly Property AllowDeletePositionen() As Boolean Implements ICheckAufFremdUpdate.AllowDeletePositionen
+    Public ReadOnly Property AllowDeletePositionen() As Boolean
         Get
             Return Not Me.RegieDaten.BearbeitungSperren
         End Get
     End Property
 
-    Public Property Abgabetermin() As Date Implements IProjektRegieVorgang.Abgabetermin
+    Public Property Abgabetermin() As Date
         Get
             ' A NULL reminder date is reported as 1 Jan 1900. The setter writes any value as
             ' given, so writing that date back stores it as a real date.
@@ -197,7 +197,7 @@ Partial Public Class clsRegieauftrag
             Me.PropertyChanged("AbgabeterminErinnern")
         End Set
     End Property
-    Public Property LetzteAenderung() As Date Implements IProjektRegieVorgang.LetzteAenderung, ICheckAufFremdUpdate.LetzteAenderung
+    Public Property LetzteAenderung() As Date
         Get
             ' If reading ErfassungsDatum throws, today is returned. This covers the exception
             ' typed DataSets raise for a DBNull column. The setter stores nothing and only
@@ -215,7 +215,7 @@ Partial Public Class clsRegieauftrag
     End Property
 
 #Region "Projektverrechnung"
-    Public Sub SetProjektVerrechnung(ByVal AuftragNr As String, ByVal AuftragStatus As Integer, ByVal SonstKey As String, ByVal LfdZaehler As Integer) Implements IProjektRegieVorgang.SetProjektVerrechnung
+    Public Sub SetProjektVerrechnung(ByVal AuftragNr As String, ByVal AuftragStatus As Integer, ByVal SonstKey As String, ByVal LfdZaehler As Integer)
         Dim KleinteilVerrechnet As tblKleinteil_Projekt_Verrechnung.Kleinteil_Projekt_VerrechnungRow
         KleinteilVerrechnet = Me.Kleinteil_Projekt_VerrechnungRow
         ' A new billing row is created only when none exists and an order number is given. An
@@ -241,19 +241,19 @@ Partial Public Class clsRegieauftrag
         Me.PropertyChanged("VerrechnetMitAuftrag")
     End Sub
 
-    Public ReadOnly Property VerrechnetMitAuftrag() As Boolean Implements IProjektRegieVorgang.VerrechnetMitAuftrag
+    Public ReadOnly Property VerrechnetMitAuftrag() As Boolean
         Get
             If Me.Kleinteil_Projekt_VerrechnungRow Is Nothing = False Then Return True 'Projektauftrag vorhanden
             Return False
         End Get
     End Property
-    Public ReadOnly Property VerrechnetMitAuftragNr() As String Implements IProjektRegieVorgang.VerrechnetMitAuftragNr
+    Public ReadOnly Property VerrechnetMitAuftragNr() As String
         Get
             If Me.Kleinteil_Projekt_VerrechnungRow Is Nothing = False Then Return Me.Kleinteil_Projekt_VerrechnungRow.AuftragNr
             Return ""
         End Get
     End Property
-    Public ReadOnly Property VerrechnetMitRechnungNr() As String Implements IProjektRegieVorgang.VerrechnetMitRechnungNr
+    Public ReadOnly Property VerrechnetMitRechnungNr() As String
         Get
             If Me.Kleinteil_Projekt_VerrechnungRow Is Nothing = False Then
                 Dim strRechNr = Me.Kleinteil_Projekt_VerrechnungRow.SonstKey
@@ -269,7 +269,7 @@ Partial Public Class clsRegieauftrag
             Return ""
         End Get
     End Property
-    Public ReadOnly Property VerrechnetMitDebitorInfo() As String Implements IProjektRegieVorgang.VerrechnetMitDebitorInfo
+    Public ReadOnly Property VerrechnetMitDebitorInfo() As String
         Get
             If Me.Kleinteil_Projekt_VerrechnungRow Is Nothing = False Then
                 Dim strRechNr = Me.Kleinteil_Projekt_VerrechnungRow.SonstKey
@@ -292,7 +292,7 @@ Partial Public Class clsRegieauftrag
             End If
         End Get
     End Property
-    Public ReadOnly Property Verrechenbar() As Boolean Implements IProjektRegieVorgang.Verrechenbar
+    Public ReadOnly Property Verrechenbar() As Boolean
         Get
             ' Billable only while not yet billed, and only in status Druck, ArtikelBestellen,
             ' Eingabe or Teillieferung. Every other case returns False.
@@ -395,7 +395,7 @@ Partial Public Class clsRegieauftrag
         End If
         Return Nothing 'Es existiert kein Detaileintrag.
     End Function
-    Public ReadOnly Property Gesamtkalkulation() As clsKalkulationDetails Implements IProjektRegieVorgang.Gesamtkalkulation
+    Public ReadOnly Property Gesamtkalkulation() As clsKalkulationDetails
         Get
             Dim Kalk As clsKalkulationDetails = Nothing
             If Kalk Is Nothing Then
@@ -489,9 +489,9 @@ Partial Public Class clsRegieauftrag
                             ' rate directly.
                             If kurszeile.WertID = 6 Then
                                 If kurszeile.Status = Me.AuftragStatus Then
-                                    VorschlagsPreis = Convert.ToDouble(kurszeile.Wert)
+                                    VorschlagsPreis = System.Convert.ToDouble(kurszeile.Wert)
                                 Else
-                                    Me.dblWechselkurs = Convert.ToDouble(kurszeile.Wert)
+                                    Me.dblWechselkurs = System.Convert.ToDouble(kurszeile.Wert)
                                 End If
                                 Exit For
                             End If
@@ -553,7 +553,7 @@ Partial Public Class clsRegieauftrag
     ''' <summary>
     ''' ID des MWSt-Satzes
     ''' </summary>
-    Public Overridable Property MWST() As Integer Implements IProjektRegieVorgang.MWST
+    Public Overridable Property MWST() As Integer
         Get
             Return Me.RegieDaten.MwstDruck
         End Get
@@ -607,10 +607,10 @@ Partial Public Class clsRegieauftrag
             Return Nothing
         End Get
     End Property
-    Public Function RechnungParagraph13() As Boolean Implements IProjektRegieVorgang.RechnungParagraph13
+    Public Function RechnungParagraph13() As Boolean
         Return Me.MWST = 4
     End Function
-    Public Property WechselkursPJWaehrung() As Double Implements IProjektRegieVorgang.WechselkursPJWaehrung
+    Public Property WechselkursPJWaehrung() As Double
         Get
             ' Always 1.0. Assigning a value only raises the notification.
             Return 1.0
@@ -628,7 +628,7 @@ Partial Public Class clsRegieauftrag
             Me.PropertyChanged("Hauswaehrung")
         End Set
     End Property
-    Public Property BearbeitungsStatus() As Short Implements ICheckAufFremdUpdate.FremdzugriffsStatus
+    Public Property BearbeitungsStatus() As Short
         Get
             ' Always 1. Assigning a value only raises the notification.
             Return 1
@@ -687,7 +687,7 @@ Partial Public Class clsRegieauftrag
             Return Me.objSonstigeDaten
         End Get
     End Property
-    Public Property MontageDMProMin() As Double
+    Public Property MontageDMProMin() As Double Implements IProjektRegieVorgang.MontageDMProMin
         Get
             Return Me.SonstigeDaten.VorgabePreisProLohnminute
         End Get
@@ -736,12 +736,12 @@ Partial Public Class clsRegieauftrag
             Me.PropertyChanged("ListenpreisKalkulation")
         End Set
     End Property
-    Public ReadOnly Property ListenpreisKalkulation() As Boolean Implements IProjektRegieVorgang.ListenpreisKalkulation
+    Public ReadOnly Property ListenpreisKalkulation() As Boolean
         Get
             Return Me.KalkulationArt = "Listenpreise"
         End Get
     End Property
-    Public Property Kalkulation() As Double Implements IProjektRegieVorgang.Kalkulation
+    Public Property Kalkulation() As Double
         Get
             Return Me.RegieDaten.ZuschlagMulti
         End Get
@@ -759,7 +759,7 @@ Partial Public Class clsRegieauftrag
             Me.PropertyChanged("LPreisKalkAufschlag")
         End Set
     End Property
-    Public Property LPreisKalkNettoAufschlag() As Double Implements IProjektRegieVorgang.LPreisKalkNettoAufschlag
+    Public Property LPreisKalkNettoAufschlag() As Double
         Get
             Return 0.0
         End Get
@@ -782,7 +782,7 @@ Partial Public Class clsRegieauftrag
     ''' <summary>
     ''' Normalweise nur für Anzeige, Preise eintragen in andere UI
     ''' </summary>
-    Public Property Kalkulation_DataNorm_Netto() As Double Implements IProjektRegieVorgang.Kalkulation_DataNorm_Netto
+    Public Property Kalkulation_DataNorm_Netto() As Double
         Get
             Return 0.0
         End Get

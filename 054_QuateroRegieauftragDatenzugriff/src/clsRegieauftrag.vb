@@ -51,7 +51,7 @@ Partial Public Class clsRegieauftrag
 #Region "Projektdaten"
     Private objListeMWSTSaetze As ObservableCollection(Of clsRegieMWSTSatz)
     Private objTableAuftragMWSTSaetze As tblKleinteil_MWSTSaetze.Kleinteil_MWSTSaetzeDataTable
-    Private objInterneBestellnummern As clsInterneBestellnummern
+    Private objInterneBestellnummern As Quatero.ProjektRegieauftrag.Basis.clsInterneBestellnummern
 
     Private objXRechnungMeldungen As List(Of clsPositionFehlerWarnung)
 #Region "ZugFeRD Stuff"
@@ -63,14 +63,11 @@ Partial Public Class clsRegieauftrag
 #End Region
     Protected Shared objProjektRegieVorgaben As clsVorgaben
     Private Shared objGlobaleVorgaben As clsVorgaben
-    Public Property VorgangArt As Byte
 #Region "Funktionsvariablen"
 
     Private objDTBemerkungen As tblKleinteil_Bemerkung.Kleinteil_BemerkungDataTable
 
 
-    Public Property AdressenSofortLaden As Boolean
-    Public Property ArtikelOhneLohnMinutenUebernehmen As Boolean
 
     ''' <summary>
     ''' This field holds the order status that KannVerrechnetWerden and the
@@ -148,7 +145,6 @@ Partial Public Class clsRegieauftrag
 
     Private objAuftraegePositionenPruefen As ObservableCollection(Of String)
 
-    Public Property RohstoffeKalkulieren As Boolean
     Private objTermine As clsKT_ABA_TerminCollection
 
     Private objListeAuftragStatus As tblAuftrag_Status.Auftrag_StatusDataTable
@@ -162,7 +158,7 @@ Partial Public Class clsRegieauftrag
         Get
             ' The value is kept in a SonstDaten row keyed by status Offen and an empty key. If
             ' no row exists, the value reads as an empty string.
-            Dim objRow As tblKleinteil_SonstDaten.Kleinteil_SonstDatenRow = GetSonstDatenRow(TypAuftragStatus.Offen, "", evrovanRegieauftragSonstigeDaten.TypSonstigeRegieDaten.ReferenznummerKunde)
+            Dim objRow As tblKleinteil_SonstDaten.Kleinteil_SonstDatenRow = GetSonstDatenRow(TypAuftragStatus.StatusNichtFestgelegt, "", evrovanRegieauftragSonstigeDaten.TypSonstigeRegieDaten.ReferenznummerKunde)
             If objRow IsNot Nothing Then
                 Return objRow.Wert
             Else
@@ -171,7 +167,7 @@ Partial Public Class clsRegieauftrag
         End Get
         Set(value As String)
             ' The change notification is raised even when the value is unchanged.
-            SetSonstDaten(TypAuftragStatus.Offen, "", evrovanRegieauftragSonstigeDaten.TypSonstigeRegieDaten.ReferenznummerKunde, value)
+            SetSonstDaten(TypAuftragStatus.StatusNichtFestgelegt, "", evrovanRegieauftragSonstigeDaten.TypSonstigeRegieDaten.ReferenznummerKunde, value)
             PropertyChanged("ReferenznummerKunde")
         End Set
     End Property
@@ -181,7 +177,7 @@ Partial Public Class clsRegieauftrag
             ' This uses the same SonstDaten lookup as ReferenznummerKunde, only with the type
             ' SachbearbeiterKunde. The property is Overridable, so a subclass can change where
             ' the value comes from.
-            Dim objRow As tblKleinteil_SonstDaten.Kleinteil_SonstDatenRow = GetSonstDatenRow(TypAuftragStatus.Offen, "", evrovanRegieauftragSonstigeDaten.TypSonstigeRegieDaten.SachbearbeiterKunde)
+            Dim objRow As tblKleinteil_SonstDaten.Kleinteil_SonstDatenRow = GetSonstDatenRow(TypAuftragStatus.StatusNichtFestgelegt, "", evrovanRegieauftragSonstigeDaten.TypSonstigeRegieDaten.SachbearbeiterKunde)
             If objRow IsNot Nothing Then
                 Return objRow.Wert
             Else
@@ -189,14 +185,14 @@ Partial Public Class clsRegieauftrag
             End If
         End Get
         Set(value As String)
-            SetSonstDaten(TypAuftragStatus.Offen, "", evrovanRegieauftragSonstigeDaten.TypSonstigeRegieDaten.SachbearbeiterKunde, value)
+            SetSonstDaten(TypAuftragStatus.StatusNichtFestgelegt, "", evrovanRegieauftragSonstigeDaten.TypSonstigeRegieDaten.SachbearbeiterKunde, value)
             PropertyChanged("SachbearbeiterKunde")
         End Set
     End Property
 
     Public Property BestelldatumKunde As Date?
         Get
-            Dim objRow As tblKleinteil_SonstDaten.Kleinteil_SonstDatenRow = GetSonstDatenRow(TypAuftragStatus.Offen, "", evrovanRegieauftragSonstigeDaten.TypSonstigeRegieDaten.BestelldatumKunde)
+            Dim objRow As tblKleinteil_SonstDaten.Kleinteil_SonstDatenRow = GetSonstDatenRow(TypAuftragStatus.StatusNichtFestgelegt, "", evrovanRegieauftragSonstigeDaten.TypSonstigeRegieDaten.BestelldatumKunde)
             If objRow IsNot Nothing AndAlso objRow.Wert <> "" Then
                 Dim datWert As Date
                 ' Text that cannot be parsed yields Nothing instead of throwing, so a damaged
@@ -211,11 +207,11 @@ Partial Public Class clsRegieauftrag
             ' Clearing the date writes an empty string instead of removing the row. The getter
             ' treats that empty string as no date.
             If Not value.HasValue Then
-                SetSonstDaten(TypAuftragStatus.Offen, "", evrovanRegieauftragSonstigeDaten.TypSonstigeRegieDaten.BestelldatumKunde, "")
+                SetSonstDaten(TypAuftragStatus.StatusNichtFestgelegt, "", evrovanRegieauftragSonstigeDaten.TypSonstigeRegieDaten.BestelldatumKunde, "")
             Else
                 ' The date is stored in the sortable pattern yyyy-MM-ddTHH:mm:ss, so the
                 ' stored text does not depend on the culture of the machine that wrote it.
-                SetSonstDaten(TypAuftragStatus.Offen, "", evrovanRegieauftragSonstigeDaten.TypSonstigeRegieDaten.BestelldatumKunde, value.Value.ToString("s"))
+                SetSonstDaten(TypAuftragStatus.StatusNichtFestgelegt, "", evrovanRegieauftragSonstigeDaten.TypSonstigeRegieDaten.BestelldatumKunde, value.Value.ToString("s"))
             End If
             PropertyChanged("BestelldatumKunde")
         End Set
@@ -275,7 +271,6 @@ Partial Public Class clsRegieauftrag
             End If
         End Get
     End Property
-    Public Property Prefix As String
     ''' <summary>
     ''' This method is Shared so that a report designer can register placeholder variables
     ''' without a loaded order. The sample values only give the layout something to show.
@@ -285,7 +280,7 @@ Partial Public Class clsRegieauftrag
         ' Prefix leaves the names without a dot.
         Dim strPrefix As String = Prefix & IIf(Prefix <> "", ".", "")
         DatenEmpfänger.SetVariable(strPrefix & "AuftragNr", "", "", True, True)
-        DatenEmpfänger.SetVariable(strPrefix & "AuftragStatus", TypAuftragStatus.Unbekannt, "", False, True)
+        DatenEmpfänger.SetVariable(strPrefix & "AuftragStatus", TypAuftragStatus.StatusNichtFestgelegt, "", False, True)
         DatenEmpfänger.SetVariable(strPrefix & "AuftragStatusBezeichnung", "", "", False, False)
 
         DatenEmpfänger.SetVariable(strPrefix & "Gewerk", "", "", True, True)
@@ -371,7 +366,7 @@ Partial Public Class clsRegieauftrag
     ''' This returns the decimal rate of the entry whose ID equals MWSTArt. If no entry matches,
     ''' it falls back to UST as a percentage, so a UST of 19 gives 0.19.
     ''' </summary>
-    Public Function GetMWSTSatz(ByVal MWSTArt As Integer) As Double
+    Public Function GetMWSTSatz(ByVal MWSTArt As Integer) As Double Implements IProjektRegieVorgang.GetMWSTSatz
         For Each satz As clsRegieMWSTSatz In ListeMWSTSaetze
             If satz.ID = MWSTArt Then
                 Return satz.MWSTSatzDezimal

@@ -197,23 +197,23 @@ Public Class evrovanRegieauftrag
         ' Wartungsrechnung shares the RechnungNummer field with Rechnung. Statuses not listed give
         ' "".
         Select Case FürStatus
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Angebot
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieAngebot
                 Return "AngebotsNummer"
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Arbeitsauftrag
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieArbeitsauftrag
                 Return "ArbeitsAuftragsNummer"
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Auftrag
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieAuftrag
                 Return "AuftragsNummer"
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Gutschrift
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieGutschrift
                 Return "GutschriftsNummer"
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Lieferschein
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieLieferschein
                 Return "LieferscheinNummer"
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Rechnung
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieRechnung
                 Return "RechnungNummer"
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Sammelrechnung
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieSammelrechnung
                 Return "SammelRgNr"
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Wartungsauftrag
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieWartungsauftrag
                 Return "WartungsAuftragsNummer"
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Wartungsrechnung
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieWartungsrechnung
                 Return "RechnungNummer"
             Case Else
                 Return ""
@@ -223,23 +223,23 @@ Public Class evrovanRegieauftrag
 
     Public Shared Function GetStatusText(ByVal FürStatus As Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus) As String
         Select Case FürStatus
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Angebot
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieAngebot
                 Return "Angebot"
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Arbeitsauftrag
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieArbeitsauftrag
                 Return "Arbeitsauftrag"
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Auftrag
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieAuftrag
                 Return "Auftrag"
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Gutschrift
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieGutschrift
                 Return "Gutschrift"
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Lieferschein
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieLieferschein
                 Return "Lieferschein"
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Rechnung
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieRechnung
                 Return "Rechnung"
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Sammelrechnung
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieSammelrechnung
                 Return "Sammelrechnung"
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Wartungsauftrag
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieWartungsauftrag
                 Return "Wartungsauftrag"
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Wartungsrechnung
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieWartungsrechnung
                 Return "Wartungsrechnung"
             Case Else
                 Return ""
@@ -248,25 +248,25 @@ Public Class evrovanRegieauftrag
 
     Public Shared Function GetCorrectSonstKeyNummernkreisObject(ByVal FürStatus As Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus) As Quatero.Basis.Nummernkreise
         Select Case FürStatus
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Angebot
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieAngebot
                 Return New Quatero.Basis.Nummernkreise(Quatero.Basis.Nummernkreise.Beleg.Angebot)
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Arbeitsauftrag
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieArbeitsauftrag
                 Return New Quatero.Basis.Nummernkreise(Quatero.Basis.Nummernkreise.Beleg.Arbeitsauftrag)
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Auftrag
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieAuftrag
                 Return New Quatero.Basis.Nummernkreise(Quatero.Basis.Nummernkreise.Beleg.Auftrag)
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Gutschrift
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieGutschrift
                 Return New Quatero.Basis.Nummernkreise(Quatero.Basis.Nummernkreise.Beleg.Gutschrift)
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Lieferschein
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieLieferschein
                 Return New Quatero.Basis.Nummernkreise(Quatero.Basis.Nummernkreise.Beleg.Lieferschein)
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Rechnung
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieRechnung
                 Return New Quatero.Basis.Nummernkreise(Quatero.Basis.Nummernkreise.Beleg.Rechnung)
             ' Sammelrechnung draws from the invoice number range. Statuses not listed give
             ' Nothing, so callers must check the result.
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Sammelrechnung
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieSammelrechnung
                 Return New Quatero.Basis.Nummernkreise(Quatero.Basis.Nummernkreise.Beleg.Rechnung)
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Wartungsauftrag
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieWartungsauftrag
                 Return New Quatero.Basis.Nummernkreise(Quatero.Basis.Nummernkreise.Beleg.Wartungsauftrag)
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Wartungsrechnung
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieWartungsrechnung
                 Return New Quatero.Basis.Nummernkreise(Quatero.Basis.Nummernkreise.Beleg.Wartungsrechnung)
             Case Else
                 Return Nothing
@@ -383,7 +383,7 @@ Public Class evrovanRegieauftrag
             Dim KdAdr As New Quatero.Adressen.Allgemein.Adresse(AdrKunde, Quatero.Adressen.Allgemein.AdrGruppe.Kunde)
             KdAdr.Nachlesen()
             ' Terminsatzdaten werden hier nicht gebraucht kommen aus Termin
-            If myRegieAUftrag.AuftragStatus = Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Arbeitsauftrag OrElse myRegieAUftrag.AuftragStatus = Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Wartungsauftrag Then
+            If myRegieAUftrag.AuftragStatus = Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieArbeitsauftrag OrElse myRegieAUftrag.AuftragStatus = Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieWartungsauftrag Then
                 myRegieAUftrag.DefaultwerteUebernehmen(KdAdr)
             Else
                 myRegieAUftrag.DefaultwerteUebernehmen(KdAdr)
@@ -404,23 +404,23 @@ Public Class evrovanRegieauftrag
     ''' </summary>
     Public Shared Function GetStatusFuerDruck(ByVal Regiestatus As Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus) As Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus
         Select Case Regiestatus
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Angebot
-                Return Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.ProjektAngebot
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Arbeitsauftrag
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieAngebot
+                Return Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.StatusAngebot
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieArbeitsauftrag
                 Return Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.ProjektArbeitsauftrag
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Auftrag
-                Return Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.ProjektAuftrag
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Gutschrift
-                Return Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.ProjektGutschrift
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Lieferschein
-                Return Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.ProjektLieferschein
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Rechnung
-                Return Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.ProjektRechnung
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Sammelrechnung
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieAuftrag
+                Return Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.StatusAuftragBestätigung
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieGutschrift
+                Return Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.StatusGutschrift
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieLieferschein
+                Return Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.StatusLieferschein
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieRechnung
+                Return Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.StatusSchlußRechnung
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieSammelrechnung
                 Return Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.ProjektSammelrechnung
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Wartungsauftrag
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieWartungsauftrag
                 Return Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.ProjektWartungsauftrag
-            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Wartungsrechnung
+            Case Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.RegieWartungsrechnung
                 Return Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.ProjektWartungsrechnung
             Case Else
                 Return Regiestatus

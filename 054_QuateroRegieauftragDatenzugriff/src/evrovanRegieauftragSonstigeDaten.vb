@@ -80,7 +80,7 @@ Public Class evrovanRegieauftragSonstigeDaten
 		Get
 			' A missing row reads as False. An existing row must hold integer text, since
 			' Convert.ToInt16 throws on anything else.
-			Return objRowRundungVerwenden IsNot Nothing AndAlso Convert.ToInt16(objRowRundungVerwenden.Wert) <> 0
+			Return objRowRundungVerwenden IsNot Nothing AndAlso System.Convert.ToInt16(objRowRundungVerwenden.Wert) <> 0
 		End Get
 		Set(value As Boolean)
 			' A row is only created when switching on. Switching off with no row leaves the

@@ -116,7 +116,7 @@ Partial Class frmeRechnung
         Me.cmd_ChoseAttachment1.Belletra_BorderRadius = 0
         Me.cmd_ChoseAttachment1.Belletra_BorderSize = 1
         Me.cmd_ChoseAttachment1.Belletra_UseCustomFlatDesign = False
-        Me.cmd_ChoseAttachment1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Autosize
+        Me.cmd_ChoseAttachment1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmd_ChoseAttachment1.EvrovanClickOnEnter = False
         Me.cmd_ChoseAttachment1.EvrovanImageKey = "Speichern"
         '
@@ -162,7 +162,7 @@ Partial Class frmeRechnung
         Me.cmd_eRechnungSenden.Belletra_BorderRadius = 0
         Me.cmd_eRechnungSenden.Belletra_BorderSize = 1
         Me.cmd_eRechnungSenden.Belletra_UseCustomFlatDesign = False
-        Me.cmd_eRechnungSenden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Autosize
+        Me.cmd_eRechnungSenden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmd_eRechnungSenden.EvrovanClickOnEnter = False
         Me.cmd_eRechnungSenden.EvrovanImageKey = "Speichern"
         '
@@ -256,7 +256,7 @@ Partial Class frmeRechnung
         Me.cmd_ChoseAttachment2.Belletra_BorderRadius = 0
         Me.cmd_ChoseAttachment2.Belletra_BorderSize = 1
         Me.cmd_ChoseAttachment2.Belletra_UseCustomFlatDesign = False
-        Me.cmd_ChoseAttachment2.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Autosize
+        Me.cmd_ChoseAttachment2.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmd_ChoseAttachment2.EvrovanClickOnEnter = False
         Me.cmd_ChoseAttachment2.EvrovanImageKey = "Speichern"
         '

@@ -32,9 +32,9 @@ Public Class DSFinVK_TarDownloader
     Friend Function StartExports(von As Date,
                                  bis As Date,
                                  SavePath As String) As List(Of KeyValuePair(Of String, String))
-        Dim FiskalyClient = FiskalyClient.getFiskalyClient(GlobaleVariablen.TssVersionType.V2)
+        Dim FiskalyClient = FiskalyConnector.FiskalyClient.getFiskalyClient(Basis.GlobaleVariablen.TssVersionType.TssVersionV2)
 
-        Dim TSEs = SQLConnect.GetData("SELECT TseGUID FROM Kasse_TSE_Kopf where TseInternalVersionNumber >= 2", False)
+        Dim TSEs = SQLConnect.GetData(New SqlClient.SqlCommand("SELECT TseGUID FROM Kasse_TSE_Kopf where TseInternalVersionNumber >= 2", Quatero.Basis.Datenbank.SQLConnect.GetSqlCon), False)
 
         Dim Export = New List(Of KeyValuePair(Of String, String))
 
@@ -73,7 +73,7 @@ Public Class DSFinVK_TarDownloader
 
         If exports.Count = 0 Then Return True
 
-        Dim FiskalyClient = FiskalyClient.getFiskalyClient(GlobaleVariablen.TssVersionType.V2)
+        Dim FiskalyClient = FiskalyConnector.FiskalyClient.getFiskalyClient(Basis.GlobaleVariablen.TssVersionType.TssVersionV2)
 
         ' For example, 2024-01-01 to 2024-01-31 gives "DSFinV-K-Export_2024-01-01-2024-01-31".
         ' Every TSE gets this same name.
@@ -92,7 +92,7 @@ Public Class DSFinVK_TarDownloader
                     Dim ExportID = exportData.Value
 
                     If String.IsNullOrWhiteSpace(ExportID) Then
-                        Info(DSFinVK, $"TAR-Export für TSE {tseGuid} konnte nicht gestartet werden.")
+                        Info(LibrasModul.DSFinVK, $"TAR-Export für TSE {tseGuid} konnte nicht gestartet werden.")
                         kpl = False
                         Continue For
                     End If
@@ -112,7 +112,7 @@ Public Class DSFinVK_TarDownloader
                     If Not exportToDownload?.State = "COMPLETED" _
                         OrElse Not FiskalyClient.DownlaodTarExport(tseGuid, ExportID, SavePath, filename) Then
 
-                        Info(DSFinVK, $"TAR-Export {ExportID} für TSE {tseGuid} konnte nicht heruntergeladen werden.")
+                        Info(LibrasModul.DSFinVK, $"TAR-Export {ExportID} für TSE {tseGuid} konnte nicht heruntergeladen werden.")
                         kpl = False
                     End If
 

@@ -26,9 +26,9 @@ Public Class Display_Epson_DM70
     Private Const CmdHelligkeit_60 = ChrW(31) & "X" & Chr(3)
     Private Const CmdHelligkeit_100 = ChrW(31) & "X" & Chr(4)
     Private CmdFullScreen As String = ""
-    Private StartBildDatei As String = ProgPfad.DatenPfad & "Bilder\KassenDisplay\StartBild.jpg"
+    Private StartBildDatei As String = App.ProgPfad.DatenPfad & "Bilder\KassenDisplay\StartBild.jpg"
 
-    Public Shared Property KeinBildDatei As String = ProgPfad.DatenPfad & "Bilder\KassenDisplay\KeinBild_D70.jpg"
+    Public Shared Property KeinBildDatei As String = App.ProgPfad.DatenPfad & "Bilder\KassenDisplay\KeinBild_D70.jpg"
     Public Property lstDisplayQueue As New List(Of DisplayQueueEntry)
     Public Property AnzeigeQueueRunning As Boolean = False
     Private Property SchnittstelleBelegt As Boolean = False
@@ -100,7 +100,7 @@ Public Class Display_Epson_DM70
             Set(value As eBildArt)
                 _BildArt = value
 
-                Dim Pfad As String = ProgPfad.DatenPfad & "Bilder\KassenDisplay\"
+                Dim Pfad As String = App.ProgPfad.DatenPfad & "Bilder\KassenDisplay\"
                 Select Case _BildArt
                     Case eBildArt.Auszahlung : Bild = Pfad & "Auszahlung.jpg"
                     Case eBildArt.Einzahlung : Bild = Pfad & "Einzahlung.jpg"
@@ -121,7 +121,7 @@ Public Class Display_Epson_DM70
             End Get
             Set(value As String)
                 _ISBN = value
-                If Not IsStringLeer(_ISBN) Then Bild = getCoverPath(_ISBN)
+                If Not UtilString.IsStringLeer(_ISBN) Then Bild = getCoverPath(_ISBN)
             End Set
         End Property
         Private _ISBN As String = ""
@@ -129,8 +129,8 @@ Public Class Display_Epson_DM70
 
         Public Function getCoverPath(ISBN As String) As String
             Dim cover As String = ""
-            If Not IsStringLeer(ISBN) Then
-                cover = ProgPfad.DatenPfad & "Bilder\" & ISBN.Replace("-", "") & ".jpg"
+            If Not UtilString.IsStringLeer(ISBN) Then
+                cover = App.ProgPfad.DatenPfad & "Bilder\" & ISBN.Replace("-", "") & ".jpg"
                 If Not File.Exists(cover) Then
                     cover = KeinBildDatei
                 End If
@@ -227,8 +227,8 @@ Public Class Display_Epson_DM70
     Private BackColor As Color
 
     Private WithEvents Timer1 As New Timer()
-    Private rBool As New RegistryBool(RegLocalUserName)
-    Private rint As New RegistryInt(RegLocalUserName)
+    Private rBool As New RegistryBool(RegistrySection.LocalUserData)
+    Private rint As New RegistryInt(RegistrySection.LocalUserData)
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Try
@@ -529,7 +529,7 @@ Public Class Display_Epson_DM70
             VariableString = "Summe: "
             e.Graphics.DrawString(VariableString & Space(AnzahlZeichenZeile - VariableString.Length - Format(SummeBeleg, "c").Length) & Format(posDaten.GesamtSumme, "c"), DMDCharacter, Brushes.Black, 1, 10)
 
-            If Not IsStringLeer(posDaten.Bild) Then
+            If Not UtilString.IsStringLeer(posDaten.Bild) Then
                 Try
                     Dim Bild As Image = GetImage(posDaten.Bild)
                     e.Graphics.DrawImage(Bild, destRect_Bild, 0, 0, 259, 329, GraphicsUnit.Pixel)
@@ -563,7 +563,7 @@ Public Class Display_Epson_DM70
 
             Dim x As Integer = 180 * 2 - 10
             Dim y As Integer = Bild_y
-            If Not IsStringLeer(GoogleLink) Then
+            If Not UtilString.IsStringLeer(GoogleLink) Then
                 e.Graphics.DrawString(GoogleLink, QRCodeFont, Brushes.Black, x, y)
             End If
             e.HasMorePages = False
@@ -577,7 +577,7 @@ Public Class Display_Epson_DM70
             LöschenansDisplaySenden(e)
             e.Graphics.PageUnit = GraphicsUnit.Pixel
             e.Graphics.DrawString(CMD_ORG_CHAR, ControlAFont, Brushes.Black, 1, 1)  'B
-            If Not IsStringLeer(TextFuerDigitalerBon) Then
+            If Not UtilString.IsStringLeer(TextFuerDigitalerBon) Then
                 Dim x As Integer = 180 * 2 - 10
                 Dim y As Integer = Bild_y
                 e.Graphics.DrawString(Left(TextFuerDigitalerBon, 35), DMDCharacter, Brushes.Black, 1, 2)
@@ -692,13 +692,13 @@ Public Class Display_Epson_DM70
 
     Public Sub New(PortName As String, DisplayName As String, Optional GoogleLinkFuerQR As String = "")
         Try
-            If IsStringLeer(PortName) Then
+            If UtilString.IsStringLeer(PortName) Then
                 MsgBox("Es wurde kein Port für das Display angegeben")
                 Exit Sub
             End If
             Me.PortName = PortName.Replace(":", "")
             GoogleLink = UtilString.NZ(GoogleLinkFuerQR)
-            If Not IsStringLeer(DisplayName) Then
+            If Not UtilString.IsStringLeer(DisplayName) Then
                 DISPLAY_NAME = DisplayName
             Else
                 DISPLAY_NAME = GlobalVar.Kasse_DisplaySystemName

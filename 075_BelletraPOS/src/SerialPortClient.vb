@@ -2,7 +2,7 @@ Imports System.IO.Ports
 
 Public Class SerialPortClient
     ''' <summary>
-    ''' The values are not contiguous: they run 0 to 17, then 100, 200 and 201.
+    ''' The values are not contiguous: they run 0 to 17, then 100, 200, 201 and on from 202.
     ''' </summary>
     Public Enum KassenDisplayConfig
         NODISPLAY = 0
@@ -26,6 +26,29 @@ Public Class SerialPortClient
         DateiPOS = 100
         Epson_DM_D70 = 200
         Externer_Monitor = 201
+        ' The display models the POS client (043) offers.
+        Epson
+        DP188U
+        DP388
+        DP560U
+        DP720U
+        DP780LU5
+        DP780PU
+        DP780SU
+        DP780U5
+        DP780U67110
+        LD95
+        LD95R
+        LD95R2
+        LD100BT100
+        LD100BT200
+        LD100LCD20
+        LD110B12
+        LD180K200
+        LD200
+        LD232
+        LD2XX
+        LRS300LRS10S12CR
     End Enum
 
     ''' <summary>

@@ -39,6 +39,18 @@ Namespace Global.Belletra.Basis.Variables
             End Get
         End Property
 
+        ''' <summary>The id of this installation of the program (Globals.ProgID).</summary>
+        Public Shared ReadOnly Property ProgID As String
+            Get
+                Return New Quatero.Basis.Globals().ProgID
+            End Get
+        End Property
+
+        ''' <summary>A setting by its name; a name not yet stored gets DefaultWert.</summary>
+        Public Shared Function GetCustomPropertyDefault(Name As String, DefaultWert As String) As String
+            Return VorgabeStr.GetVorgabewert(Name, DefaultWert)
+        End Function
+
         Public Shared ReadOnly Property KundeDefaultLand As String
             Get
                 Return VorgabeStr.GetVorgabewert("KundeDefaultLand", "D")
@@ -154,6 +166,49 @@ Namespace Global.Belletra.Basis.Variables
                 Return VorgabeStr.GetVorgabewert("mediacontrol_Password", "")
             End Get
         End Property
+#End Region
+#Region "Kasse"
+        ''' <summary>The register signs with a TSE (KassenSichV).</summary>
+        Public Shared ReadOnly Property KassenSichV_Aktiv As Boolean
+            Get
+                Return VorgabeBool.GetVorgabewert("KassenSichV_Aktiv", False)
+            End Get
+        End Property
+        Public Shared ReadOnly Property Fiskaly_TssID As String
+            Get
+                Return VorgabeStr.GetVorgabewert("KassenSichV_TssID", "")
+            End Get
+        End Property
+        Public Shared ReadOnly Property Fiskaly_TssVersion As GlobaleVariablen.TssVersionType
+            Get
+                Return CType(VorgabeInt.GetVorgabewert("Fiskaly_TssVersion", GlobaleVariablen.TssVersionType.TssVersionV2), GlobaleVariablen.TssVersionType)
+            End Get
+        End Property
+        ''' <summary>Full and reduced VAT rate as fractions (19 % = 0.19).</summary>
+        Public Shared ReadOnly Property Mwst_Voll As Double
+            Get
+                Return VorgabeDouble.GetVorgabewert("MwSt_voll", 19.0#) / 100
+            End Get
+        End Property
+        Public Shared ReadOnly Property Mwst_Halb As Double
+            Get
+                Return VorgabeDouble.GetVorgabewert("MwSt_halb", 7.0#) / 100
+            End Get
+        End Property
+        Public Shared ReadOnly Property Kasse_DisplaySystemName As String
+            Get
+                Return VorgabeStr.GetVorgabewert("Kasse_DisplaySystemName", "")
+            End Get
+        End Property
+        Public Shared ReadOnly Property ProgrammVersion As String
+            Get
+                Return Variablen.ProgrammVersion
+            End Get
+        End Property
+        ''' <summary>The company data (Quatero.Basis.Firmendaten) as one object.</summary>
+        Public Shared Function getFirmierung() As Firmierung
+            Return Variablen.getFirmierung
+        End Function
 #End Region
     End Class
 End Namespace

@@ -7,6 +7,21 @@ Namespace Global.Belletra.Basis
         Public Enum LibrasModul
             Export = 25
             KBL_Orderman = 26
+            Adressen
+            Adressverwaltung
+            AdrAuswahl
+            Personalverwaltung
+            Filialmodul
+            Vierbasis
+            POS
+            DSFinVK
+            HardwareModul
+        End Enum
+
+        ''' <summary>Level of an entry; the values are those of Quatero.Basis.ProgLog.Wichtigkeit, which takes them.</summary>
+        Public Enum Wichtigkeit
+            Normal = 1
+            Warnung = 2
         End Enum
 
         Private Sub Schreiben(Modul As LibrasModul, Stufe As String, Text As String, Optional ex As System.Exception = Nothing)
@@ -28,6 +43,10 @@ Namespace Global.Belletra.Basis
 
         Public Sub Warn(Modul As LibrasModul, ex As System.Exception)
             Schreiben(Modul, "Warnung", "", ex)
+        End Sub
+
+        Public Sub Warn(Modul As LibrasModul, Text As String, Optional ex As System.Exception = Nothing)
+            Schreiben(Modul, "Warnung", Text, ex)
         End Sub
 
         Public Sub Exception(Modul As LibrasModul, ex As System.Exception)

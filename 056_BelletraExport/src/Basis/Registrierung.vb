@@ -24,5 +24,12 @@ Namespace Global.Belletra.Basis
                 Return False
             End Get
         End Property
+
+        ''' <summary>Alphabuch bookshop licence; never granted here.</summary>
+        Public ReadOnly Property IsAlphaBuchBuchhandlung As Boolean
+            Get
+                Return False
+            End Get
+        End Property
     End Class
 End Namespace

@@ -73,11 +73,11 @@ Public Class DSFinVK_Export_Form
             Dim exporter = New DSFinVK_Export()
             ' Folder name is "dd.MM.yyyy bis dd.MM.yyyy", e.g. "C:\TEMP\DSFinV-K\01.01.2023 bis
             ' 31.12.2023".
-            Dim path = $"{BackslashAnhängen(Me.txtPath.Text)}{von.Day.ToString("00")}.{von.Month.ToString("00")}.{von.Year} bis {bis.Day.ToString("00")}.{bis.Month.ToString("00")}.{bis.Year}"
+            Dim path = $"{Quatero.Basis.Datentypen.UtilString.BackslashAnhängen(Me.txtPath.Text)}{von.Day.ToString("00")}.{von.Month.ToString("00")}.{von.Year} bis {bis.Day.ToString("00")}.{bis.Month.ToString("00")}.{bis.Year}"
             exporter.DoExport(Me.cmbVonKasse.SelectedValue, Me.cmbBisKasse.SelectedValue, von, bis, path, exportOptionen)
             exporter = Nothing
         Else
-            For year = von.Year To bis.Year
+            For year As Integer = von.Year To bis.Year
                 Dim vonTmp As DateTime
                 Dim bisTmp As DateTime
 
@@ -95,7 +95,7 @@ Public Class DSFinVK_Export_Form
                 End If
 
                 Dim exporterSingle = New DSFinVK_Export()
-                Dim pathSingle = $"{BackslashAnhängen(Me.txtPath.Text)}{vonTmp.Day.ToString("00")}.{vonTmp.Month.ToString("00")}.{vonTmp.Year} bis {bisTmp.Day.ToString("00")}.{bisTmp.Month.ToString("00")}.{bisTmp.Year}"
+                Dim pathSingle = $"{Quatero.Basis.Datentypen.UtilString.BackslashAnhängen(Me.txtPath.Text)}{vonTmp.Day.ToString("00")}.{vonTmp.Month.ToString("00")}.{vonTmp.Year} bis {bisTmp.Day.ToString("00")}.{bisTmp.Month.ToString("00")}.{bisTmp.Year}"
                 exporterSingle.DoExport(Me.cmbVonKasse.SelectedValue, Me.cmbBisKasse.SelectedValue, vonTmp, bisTmp, pathSingle, exportOptionen)
                 ' Runs after every yearly export but not after the single export.
                 DSFinVK_DataHandler.ResetSummen()
@@ -127,8 +127,8 @@ Public Class DSFinVK_Export_Form
         dialog.ShowDialog()
 
         ' On cancel, SelectedPath stays empty and the previous path is kept.
-        If (IsStringLeer(dialog.SelectedPath) = False) Then
-            Me.txtPath.Text = BackslashAnhängen(dialog.SelectedPath)
+        If (Quatero.Basis.Datentypen.UtilString.IsStringLeer(dialog.SelectedPath) = False) Then
+            Me.txtPath.Text = Quatero.Basis.Datentypen.UtilString.BackslashAnhängen(dialog.SelectedPath)
         End If
     End Sub
 

@@ -149,7 +149,7 @@ Public Class GoBD_Export
 
             ' Dates are returned as yyyymmdd (style 112). Only rows with InAktiv<>0 and one of the
             ' listed Art values are exported. The date range includes both bounds.
-            Dim dt As DataTable = SQLConnect.GetData($"SELECT  Nummer, Bezeichnung, RechnungNummer, LieferscheinNummer,Gruppe, KundenNummer,
+            Dim dt As DataTable = SQLConnect.GetData(New SqlClient.SqlCommand($"SELECT  Nummer, Bezeichnung, RechnungNummer, LieferscheinNummer,Gruppe, KundenNummer,
                                                             Anrede, Name1, Name2, Name3, Strasse, PLZ, Ort, CONVERT(CHAR(8),[ErfassungsDatum],112) as ErfassungsDatum, CONVERT(CHAR(8),[RechungsDatum],112) as RechnungsDatum,CONVERT(CHAR(8),[BuchnungsDatum],112)  as Buchungsdatum, LS_Gedruckt,
                                                             RG_Gedruckt, Rabatt, Skonto, Art, VorgangsNummer, RGGutschriftsNummer, Druckwährung, Suchname, CONVERT(CHAR(8),[Gedruckt_Am],112) as GedrucktAm, Land,
                                                             AllgemeinBetrag as EndBetrag, AllgemeinBetrag_ohne as EndBetrag_ohne, AllgemeinBetrag_halb as EndBetrag_halb, AllgemeinBetrag_voll as EndBetrag_voll,
@@ -158,7 +158,7 @@ Public Class GoBD_Export
                                                             where InAktiv<>0 AND Art IN (1,2,3,5,6,8) 
                                                             AND Rechungsdatum>='{UtilDate.DateToSQLFormat(VonDatum)}'
                                                             AND Rechungsdatum<='{UtilDate.DateToSQLFormat(BisDatum)}'
-                                                            ORDER BY Nummer ASC", False)
+                                                            ORDER BY Nummer ASC", Quatero.Basis.Datenbank.SQLConnect.GetSqlCon), False)
 
             If dt IsNot Nothing Then
 
@@ -189,14 +189,14 @@ Public Class GoBD_Export
 
             ' The filter must match the header query so that the exported line items belong
             ' exactly to the exported headers. Change both together.
-            Dim dt As DataTable = SQLConnect.GetData($"SELECT ke.KopfNummer, ke.LaufendeNummer, ke.PositionsNummer, ke.Stueck, ke.MatchCode, ke.Bezeichnung, ke.Bemerkung,
+            Dim dt As DataTable = SQLConnect.GetData(New SqlClient.SqlCommand($"SELECT ke.KopfNummer, ke.LaufendeNummer, ke.PositionsNummer, ke.Stueck, ke.MatchCode, ke.Bezeichnung, ke.Bemerkung,
                                                             ke.MWST, ke.MwstSatz, ke.VK1, ke.VK2, ke.Rabatt, ke.EK, ke.ReservierungsNummer, ke.VorgangsArtikel, ke.BundleArtikel
                                                             FROM KleinteilElemente as ke INNER JOIN KleinteilKopf as kk ON ke.Kopfnummer = kk.Nummer
                                                             where kk.InAktiv<>0 AND kk.Art IN (1,2,3,5,6,8) 
                                                             AND kk.Rechungsdatum>='{UtilDate.DateToSQLFormat(VonDatum)}'
                                                             AND kk.Rechungsdatum>='{UtilDate.DateToSQLFormat(VonDatum)}'
                                                             AND kk.Rechungsdatum<='{UtilDate.DateToSQLFormat(BisDatum)}'
-                                                            Order BY kk.Nummer ASC", False)
+                                                            Order BY kk.Nummer ASC", Quatero.Basis.Datenbank.SQLConnect.GetSqlCon), False)
 
             If dt IsNot Nothing Then
 

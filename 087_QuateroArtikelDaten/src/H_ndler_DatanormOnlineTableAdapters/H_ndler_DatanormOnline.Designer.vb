@@ -297,6 +297,16 @@ Namespace Händler_DatanormOnlineTableAdapters
             Return dataTable
         End Function
         
+        ''' <summary>The dealers of one HKZ.</summary>
+        Public Overloads Overridable Function GetDataByHKZ(ByVal HKZ As String) As Quatero.Artikel.Daten.Händler_DatanormOnline.Händler_DatanormOnlineDataTable
+            Dim command As New Global.System.Data.SqlClient.SqlCommand(Me.CommandCollection(0).CommandText & " WHERE (HKZ = @HKZ)", Me.Connection)
+            command.Parameters.Add("@HKZ", Global.System.Data.SqlDbType.NVarChar).Value = If(HKZ, CObj(Global.System.DBNull.Value))
+            Me.Adapter.SelectCommand = command
+            Dim dataTable As New Quatero.Artikel.Daten.Händler_DatanormOnline.Händler_DatanormOnlineDataTable()
+            Me.Adapter.Fill(dataTable)
+            Return dataTable
+        End Function
+        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _

@@ -96,7 +96,7 @@ Namespace Dsfinvk.Models
                     Bon.Z_KASSE_ID = dtBeleg.KassenNr
                     Dim Abschluss_FK As Integer = UtilInt.NZ(dtBeleg("Abschluss_FK"), 0)
                     If Abschluss_FK > 0 Then
-                        Dim dtAbschluss As DataTable = SQLConnect.GetData("SELECT * FROM Kasse_AbschlussDaten WHERE ID=" & Abschluss_FK, False)
+                        Dim dtAbschluss As DataTable = SQLConnect.GetData(New SqlClient.SqlCommand("SELECT * FROM Kasse_AbschlussDaten WHERE ID=" & Abschluss_FK, Quatero.Basis.Datenbank.SQLConnect.GetSqlCon), False)
                         If dtAbschluss IsNot Nothing AndAlso dtAbschluss.Rows.Count > 0 Then
                             Dim rw As DataRow = dtAbschluss.Rows(0)
                             Bon.Z_Erstellung = AbschlussDatum(rw).ToString("yyyy-MM-ddTHH:mm:ssZ")
@@ -301,7 +301,7 @@ Namespace Dsfinvk.Models
                 Return Nothing
             End If
 
-            Dim abschlussTabelle As DataTable = SQLConnect.GetData("SELECT * FROM Kasse_AbschlussDaten WHERE ID=" & abschlussId, False)
+            Dim abschlussTabelle As DataTable = SQLConnect.GetData(New SqlClient.SqlCommand("SELECT * FROM Kasse_AbschlussDaten WHERE ID=" & abschlussId, Quatero.Basis.Datenbank.SQLConnect.GetSqlCon), False)
             If abschlussTabelle Is Nothing OrElse abschlussTabelle.Rows.Count <> 1 Then
                 Return Nothing
             End If

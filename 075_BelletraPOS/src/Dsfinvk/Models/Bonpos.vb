@@ -29,7 +29,7 @@ Public Class Bonpos
         ' --- 02.08.2024 -> Inhalt anpassen ab taxonomie 2.3
         ' die Vorgangsnr kann doppelt sein und ist somit nicht eindeutig. Daher beim Datum auch die Uhrzeit berücksichtigen
         ' Abschluss_FK um die im Z Bon enthaltenen Belege zu gruppieren
-        Dim dt As DataTable = Quatero.Basis.Datenbank.SQLConnect.GetData("SELECT b.Datum, b.Abschluss_FK, v.* FROM KassenVorgänge as v INNER JOIN KassenBelege as b on v.BelegNr = b.BelegNr and v.KassenNr = b.KassenNr  WHERE b.Datum>='" & Quatero.Basis.Datentypen.UtilDate.DateToSQLFormatWithMilliSeconds(VonDatum) & "' AND b.Datum <='" & Quatero.Basis.Datentypen.UtilDate.DateToSQLFormatWithMilliSeconds(BisDatum) & "'" & $" AND b.KassenNr >= {VonKassenNr} AND b.KassenNr <= {BisKassenNr} ORDER BY v.Datum, v.LfdNummer", False)
+        Dim dt As DataTable = Quatero.Basis.Datenbank.SQLConnect.GetData(New SqlClient.SqlCommand("SELECT b.Datum, b.Abschluss_FK, v.* FROM KassenVorgänge as v INNER JOIN KassenBelege as b on v.BelegNr = b.BelegNr and v.KassenNr = b.KassenNr  WHERE b.Datum>='" & Quatero.Basis.Datentypen.UtilDate.DateToSQLFormatWithMilliSeconds(VonDatum) & "' AND b.Datum <='" & Quatero.Basis.Datentypen.UtilDate.DateToSQLFormatWithMilliSeconds(BisDatum) & "'" & $" AND b.KassenNr >= {VonKassenNr} AND b.KassenNr <= {BisKassenNr} ORDER BY v.Datum, v.LfdNummer", Quatero.Basis.Datenbank.SQLConnect.GetSqlCon), False)
         ' --- ende 02.08.2024
 
         Dim isbn As String = ""
@@ -75,7 +75,7 @@ Public Class Bonpos
                 ' same day at 23:59:59.
                 If abschlussid > 0 Then
                     ' One extra query runs for every row that has a closing id.
-                    Dim dtZ As DataTable = Quatero.Basis.Datenbank.SQLConnect.GetData("SELECT * FROM Kasse_AbschlussDaten WHERE ID=" & abschlussid, False)
+                    Dim dtZ As DataTable = Quatero.Basis.Datenbank.SQLConnect.GetData(New SqlClient.SqlCommand("SELECT * FROM Kasse_AbschlussDaten WHERE ID=" & abschlussid, Quatero.Basis.Datenbank.SQLConnect.GetSqlCon), False)
                     If dtZ IsNot Nothing AndAlso dtZ.Rows.Count > 0 Then
                         Dim drZ As DataRow = dtZ.Rows(0)
                         pos.Z_Erstellung = AbschlussDatum(drZ).ToString("yyyy-MM-ddTHH:mm:ssZ")

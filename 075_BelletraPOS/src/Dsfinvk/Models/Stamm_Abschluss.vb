@@ -1,9 +1,9 @@
-Imports Belletra.Kasse.Daten.Kasse_AbschlussDatenTableAdapters
-Imports Belletra.Kasse.Daten.KassenTableAdapters
-Imports Belletra.Kasse.Daten.Kasse_AbschlussDaten
+Imports Belletra.POS.Kasse_AbschlussDatenTableAdapters
+Imports Belletra.POS.KassenTableAdapters
+Imports Belletra.POS.Kasse_AbschlussDaten
 Imports Belletra.Kasse.Daten
 Imports Quatero.Basis
-Imports Belletra.Basis.KassenBelegeTableAdapters
+Imports Belletra.POS.KassenBelegeTableAdapters
 Imports Belletra.Basis.Variables
 
 Namespace Dsfinvk.Models
@@ -101,9 +101,9 @@ Namespace Dsfinvk.Models
                     ' ones. If several have Beleg_VorgangsArt 99, the last one wins; if none has
                     ' it, the TSE row gets ID 0 and an empty serial.
                     For i As Integer = 0 To dtBelege.Rows.Count - 1
-                        If CDbl(CType(dtBelege.Rows(i), Belletra.Basis.KassenBelege.KassenBelegeRow).Beleg_VorgangsArt) = 99 Then
-                            lngIDTSE = CType(dtBelege.Rows(i), Belletra.Basis.KassenBelege.KassenBelegeRow).BelegNr
-                            strSerienummerTSE = CType(dtBelege.Rows(i), Belletra.Basis.KassenBelege.KassenBelegeRow).TransactionGuid
+                        If CDbl(CType(dtBelege.Rows(i), KassenBelege.KassenBelegeRow).Beleg_VorgangsArt) = 99 Then
+                            lngIDTSE = CType(dtBelege.Rows(i), KassenBelege.KassenBelegeRow).BelegNr
+                            strSerienummerTSE = CType(dtBelege.Rows(i), KassenBelege.KassenBelegeRow).TransactionGuid
                         End If
                     Next
 

@@ -17,10 +17,10 @@ Namespace Dsfinvk.Models
         Public Shared Function LoadDaten(KassenNr As Integer, BelegNr As Long, transaktionsID As String, objKopf As Bonkopf) As TSE_Transaktion
             ' A null id becomes an empty string, and single quotes are doubled so the id stays
             ' inside the SQL string literal.
-            Dim dt = SQLConnect.GetData("SELECT * FROM Kasse_TSE_Daten as t WHERE t.BelegNr=" & BelegNr & " AND t.KassenNr=" & KassenNr & " AND t.TransaktionsGUID = '" & If(transaktionsID, "").Replace("'", "''") & "'", False)
+            Dim dt = SQLConnect.GetData(New SqlClient.SqlCommand("SELECT * FROM Kasse_TSE_Daten as t WHERE t.BelegNr=" & BelegNr & " AND t.KassenNr=" & KassenNr & " AND t.TransaktionsGUID = '" & If(transaktionsID, "").Replace("'", "''") & "'", Quatero.Basis.Datenbank.SQLConnect.GetSqlCon), False)
             If dt Is Nothing OrElse dt.Rows.Count = 0 Then
-                Dim newKasse_TSE_Daten As Basis.tblKasse_TSE_Daten.Kasse_TSE_DatenRow = Nothing
-                Dim tblKasse_TSE_Daten As Basis.tblKasse_TSE_Daten.Kasse_TSE_DatenDataTable = Nothing
+                Dim newKasse_TSE_Daten As tblKasse_TSE_Daten.Kasse_TSE_DatenRow = Nothing
+                Dim tblKasse_TSE_Daten As tblKasse_TSE_Daten.Kasse_TSE_DatenDataTable = Nothing
                 Dim Transaction As New Datenklassen.FiskalyTransaction()
                 If Basis.Variables.GlobalVar.KassenSichV_Aktiv Then
                     If transaktionsID IsNot Nothing AndAlso transaktionsID.Trim() <> "" Then
@@ -33,7 +33,7 @@ Namespace Dsfinvk.Models
                             newKasse_TSE_Daten = DSFinVK_DataHandler.getKassenSichV_Client(Basis.Variables.GlobalVar.Fiskaly_TssVersion).SaveTransactionToDB(KassenNr, CInt(BelegNr), Transaction)
                             ' Reading it back means the exported fields come from the saved row,
                             ' in the same shape as rows that were already stored.
-                            dt = SQLConnect.GetData("SELECT * FROM Kasse_TSE_Daten as t WHERE t.BelegNr=" & BelegNr & " AND t.KassenNr=" & KassenNr & " AND t.TransaktionsGUID = '" & If(transaktionsID, "").Replace("'", "''") & "'", False)
+                            dt = SQLConnect.GetData(New SqlClient.SqlCommand("SELECT * FROM Kasse_TSE_Daten as t WHERE t.BelegNr=" & BelegNr & " AND t.KassenNr=" & KassenNr & " AND t.TransaktionsGUID = '" & If(transaktionsID, "").Replace("'", "''") & "'", Quatero.Basis.Datenbank.SQLConnect.GetSqlCon), False)
                         End If
                     End If
                 End If

@@ -116,8 +116,8 @@ Namespace Dsfinvk.Models
         Public Overrides Property Dateiname As String
 
         Public Shared Function LoadDaten(ByVal abschluss As Stamm_Abschluss, ByVal KassenNr As Integer) As Stamm_Terminal
-            Dim taKasse As New Belletra.Kasse.Daten.KassenTableAdapters.KassenTableAdapter
-            Dim tblKasse As Belletra.Kasse.Daten.Kassen.KassenDataTable = taKasse.GetDataBy_KassenNr(KassenNr)
+            Dim taKasse As New KassenTableAdapters.KassenTableAdapter
+            Dim tblKasse As Kassen.KassenDataTable = taKasse.GetDataBy_KassenNr(KassenNr)
             ' If no register row matches, the serial number is left empty rather than failing.
             Dim seriennummer As String = If(tblKasse.Rows.Count > 0, Convert.ToString(tblKasse.Rows(0)("Seriennummer")), String.Empty)
             Return LoadDaten(abschluss, KassenNr, seriennummer)
@@ -223,12 +223,12 @@ Namespace Dsfinvk.Models
 
             Dim strTSE_GUID As String = ""
 
-            Using cta As New Basis.tblKasse_TSE_DatenTableAdapters.Kasse_TSE_DatenTableAdapter
+            Using cta As New tblKasse_TSE_DatenTableAdapters.Kasse_TSE_DatenTableAdapter
                 ' CInt throws OverflowException when the receipt number is outside the Integer
                 ' range. Only the first matching row is used.
-                Dim tblTSE As Basis.tblKasse_TSE_Daten.Kasse_TSE_DatenDataTable = cta.GetDataByBelegDaten(KassenNr, CInt(AbschlussBelegNr), TransaktionsID)
+                Dim tblTSE As tblKasse_TSE_Daten.Kasse_TSE_DatenDataTable = cta.GetDataByBelegDaten(KassenNr, CInt(AbschlussBelegNr), TransaktionsID)
                 If (tblTSE IsNot Nothing) AndAlso (tblTSE.Rows.Count > 0) Then
-                    strTSE_GUID = (CType(tblTSE.Rows(0), Basis.tblKasse_TSE_Daten.Kasse_TSE_DatenRow)).TseGuid
+                    strTSE_GUID = (CType(tblTSE.Rows(0), tblKasse_TSE_Daten.Kasse_TSE_DatenRow)).TseGuid
                 Else
                     ' When no signature record exists for this receipt, the globally configured
                     ' TSS id is used instead.
@@ -356,9 +356,9 @@ Namespace Dsfinvk.Models
         ''' The rates are read from the transactions between VonDatum and BisDatum of the closing
         ''' row.
         ''' </summary>
-        Public Shared Function LoadDaten(abschluss As Stamm_Abschluss, abschlussrow As Kasse.Daten.Kasse_AbschlussDaten.Kasse_AbschlussDatenRow) As List(Of Stamm_USt)
+        Public Shared Function LoadDaten(abschluss As Stamm_Abschluss, abschlussrow As Kasse_AbschlussDaten.Kasse_AbschlussDatenRow) As List(Of Stamm_USt)
             Dim tmp As New List(Of Stamm_USt)
-            Dim taVorgänge As New Basis.KassenVorgängeTableAdapters.KassenVorgängeTableAdapter
+            Dim taVorgänge As New KassenVorgängeTableAdapters.KassenVorgängeTableAdapter
 
             ' Always yields exactly three rows, with keys 0, 1 and 2, whatever the receipts
             ' contain.
