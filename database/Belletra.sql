@@ -1176,3 +1176,33 @@ CREATE TABLE [dbo].[Kasse_TSE_Kopf] (
     [TseInternalVersionNumber] INT NULL
 );
 GO
+
+-- Tables of three more typed DataSets of 025_LiBraSArtikelDatenzugriff.
+-- Artikel_ReservierungLogTabelle: one counter row; MaxKey is the last reservation number handed out.
+IF OBJECT_ID(N'Artikel_ReservierungLogTabelle') IS NULL
+CREATE TABLE [dbo].[Artikel_ReservierungLogTabelle] (
+    [ID] INT NOT NULL,
+    [MaxKey] VARCHAR(20) NULL,
+    CONSTRAINT [PK_Artikel_ReservierungLogTabelle] PRIMARY KEY ([ID])
+);
+GO
+INSERT INTO [dbo].[Artikel_ReservierungLogTabelle] ([ID], [MaxKey])
+SELECT 1, '00000000' WHERE NOT EXISTS (SELECT 1 FROM [dbo].[Artikel_ReservierungLogTabelle]);
+GO
+-- Artikel_Bratavan_ShopBest_ELS: delivery-file lines of shop orders waiting to become web orders.
+IF OBJECT_ID(N'Artikel_Bratavan_ShopBest_ELS') IS NULL
+CREATE TABLE [dbo].[Artikel_Bratavan_ShopBest_ELS] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [ELSZeile] VARCHAR(MAX) NULL,
+    [Verarbeitet] BIT NOT NULL DEFAULT 0,
+    CONSTRAINT [PK_Artikel_Bratavan_ShopBest_ELS] PRIMARY KEY ([ID])
+);
+GO
+-- Artikel_BestellungLieferantZuordnen: orders to LieferantNr go to BestBeiLieferant instead.
+IF OBJECT_ID(N'Artikel_BestellungLieferantZuordnen') IS NULL
+CREATE TABLE [dbo].[Artikel_BestellungLieferantZuordnen] (
+    [LieferantNr] INT NOT NULL,
+    [BestBeiLieferant] INT NOT NULL,
+    CONSTRAINT [PK_Artikel_BestellungLieferantZuordnen] PRIMARY KEY ([LieferantNr])
+);
+GO

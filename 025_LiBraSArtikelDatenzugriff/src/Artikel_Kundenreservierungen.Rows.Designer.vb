@@ -38,55 +38,405 @@ Partial Public Class Artikel_Kundenreservierungen
             End Set
         End Property
         
-        Public Property LfdNr() As Integer
+        Public Property KundenNr() As Integer
             Get
                 Try 
-                    Return CType(Me(Me.tableArtikel_KundenReservierung.LfdNrColumn),Integer)
+                    Return CType(Me(Me.tableArtikel_KundenReservierung.KundenNrColumn),Integer)
                 Catch e As System.InvalidCastException
                     Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
                 End Try
             End Get
             Set
-                Me(Me.tableArtikel_KundenReservierung.LfdNrColumn) = value
+                Me(Me.tableArtikel_KundenReservierung.KundenNrColumn) = value
             End Set
         End Property
         
-        Public Property ReservierungInfo() As String
+        Public Property DatumOrder() As Date
             Get
                 Try 
-                    Return CType(Me(Me.tableArtikel_KundenReservierung.ReservierungInfoColumn),String)
+                    Return CType(Me(Me.tableArtikel_KundenReservierung.DatumOrderColumn),Date)
                 Catch e As System.InvalidCastException
                     Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
                 End Try
             End Get
             Set
-                Me(Me.tableArtikel_KundenReservierung.ReservierungInfoColumn) = value
+                Me(Me.tableArtikel_KundenReservierung.DatumOrderColumn) = value
             End Set
         End Property
         
-        Public Function IsVorgangNrNull() As Boolean
-            Return Me.IsNull(Me.tableArtikel_KundenReservierung.VorgangNrColumn)
+        Public Property Skonto() As Double
+            Get
+                Try 
+                    Return CType(Me(Me.tableArtikel_KundenReservierung.SkontoColumn),Double)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableArtikel_KundenReservierung.SkontoColumn) = value
+            End Set
+        End Property
+        
+        Public Property DatumSkontoBis() As Date
+            Get
+                Try 
+                    Return CType(Me(Me.tableArtikel_KundenReservierung.DatumSkontoBisColumn),Date)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableArtikel_KundenReservierung.DatumSkontoBisColumn) = value
+            End Set
+        End Property
+        
+        Public Property IhrZeichen() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableArtikel_KundenReservierung.IhrZeichenColumn),String)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableArtikel_KundenReservierung.IhrZeichenColumn) = value
+            End Set
+        End Property
+        
+        Public Property UnserZeichen() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableArtikel_KundenReservierung.UnserZeichenColumn),String)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableArtikel_KundenReservierung.UnserZeichenColumn) = value
+            End Set
+        End Property
+        
+        Public Property Bemerkung() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableArtikel_KundenReservierung.BemerkungColumn),String)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableArtikel_KundenReservierung.BemerkungColumn) = value
+            End Set
+        End Property
+        
+        Public Property Verarbeitungshinweis() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableArtikel_KundenReservierung.VerarbeitungshinweisColumn),String)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableArtikel_KundenReservierung.VerarbeitungshinweisColumn) = value
+            End Set
+        End Property
+        
+        Public Property eMail_Abweichend() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableArtikel_KundenReservierung.eMail_AbweichendColumn),String)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableArtikel_KundenReservierung.eMail_AbweichendColumn) = value
+            End Set
+        End Property
+        
+        Public Property eMail_BE() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableArtikel_KundenReservierung.eMail_BEColumn),Boolean)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableArtikel_KundenReservierung.eMail_BEColumn) = value
+            End Set
+        End Property
+        
+        Public Property eMail_WE() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableArtikel_KundenReservierung.eMail_WEColumn),Boolean)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableArtikel_KundenReservierung.eMail_WEColumn) = value
+            End Set
+        End Property
+        
+        Public Property eMail_FM() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableArtikel_KundenReservierung.eMail_FMColumn),Boolean)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableArtikel_KundenReservierung.eMail_FMColumn) = value
+            End Set
+        End Property
+        
+        Public Property eMail_BE_sent() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableArtikel_KundenReservierung.eMail_BE_sentColumn),Boolean)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableArtikel_KundenReservierung.eMail_BE_sentColumn) = value
+            End Set
+        End Property
+        
+        Public Property eMail_WE_sent() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableArtikel_KundenReservierung.eMail_WE_sentColumn),Boolean)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableArtikel_KundenReservierung.eMail_WE_sentColumn) = value
+            End Set
+        End Property
+        
+        Public Property eMail_FM_sent() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableArtikel_KundenReservierung.eMail_FM_sentColumn),Boolean)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableArtikel_KundenReservierung.eMail_FM_sentColumn) = value
+            End Set
+        End Property
+        
+        Public Property ArtBenachrichtigung() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableArtikel_KundenReservierung.ArtBenachrichtigungColumn),Short)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableArtikel_KundenReservierung.ArtBenachrichtigungColumn) = value
+            End Set
+        End Property
+        
+        Public Property InfoFlag() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableArtikel_KundenReservierung.InfoFlagColumn),Integer)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableArtikel_KundenReservierung.InfoFlagColumn) = value
+            End Set
+        End Property
+        
+        Public Property Anrufen() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableArtikel_KundenReservierung.AnrufenColumn),Boolean)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableArtikel_KundenReservierung.AnrufenColumn) = value
+            End Set
+        End Property
+        
+        Public Property ModusAbholscheinAusgabe() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableArtikel_KundenReservierung.ModusAbholscheinAusgabeColumn),Short)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableArtikel_KundenReservierung.ModusAbholscheinAusgabeColumn) = value
+            End Set
+        End Property
+        
+        Public Function IsKundenNrNull() As Boolean
+            Return Me.IsNull(Me.tableArtikel_KundenReservierung.KundenNrColumn)
         End Function
         
-        Public Sub SetVorgangNrNull()
-            Me(Me.tableArtikel_KundenReservierung.VorgangNrColumn) = System.Convert.DBNull
+        Public Sub SetKundenNrNull()
+            Me(Me.tableArtikel_KundenReservierung.KundenNrColumn) = System.Convert.DBNull
         End Sub
         
-        Public Function IsLfdNrNull() As Boolean
-            Return Me.IsNull(Me.tableArtikel_KundenReservierung.LfdNrColumn)
+        Public Function IsDatumOrderNull() As Boolean
+            Return Me.IsNull(Me.tableArtikel_KundenReservierung.DatumOrderColumn)
         End Function
         
-        Public Sub SetLfdNrNull()
-            Me(Me.tableArtikel_KundenReservierung.LfdNrColumn) = System.Convert.DBNull
+        Public Sub SetDatumOrderNull()
+            Me(Me.tableArtikel_KundenReservierung.DatumOrderColumn) = System.Convert.DBNull
         End Sub
         
-        Public Function IsReservierungInfoNull() As Boolean
-            Return Me.IsNull(Me.tableArtikel_KundenReservierung.ReservierungInfoColumn)
+        Public Function IsSkontoNull() As Boolean
+            Return Me.IsNull(Me.tableArtikel_KundenReservierung.SkontoColumn)
         End Function
         
-        Public Sub SetReservierungInfoNull()
-            Me(Me.tableArtikel_KundenReservierung.ReservierungInfoColumn) = System.Convert.DBNull
+        Public Sub SetSkontoNull()
+            Me(Me.tableArtikel_KundenReservierung.SkontoColumn) = System.Convert.DBNull
         End Sub
+        
+        Public Function IsDatumSkontoBisNull() As Boolean
+            Return Me.IsNull(Me.tableArtikel_KundenReservierung.DatumSkontoBisColumn)
+        End Function
+        
+        Public Sub SetDatumSkontoBisNull()
+            Me(Me.tableArtikel_KundenReservierung.DatumSkontoBisColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IsIhrZeichenNull() As Boolean
+            Return Me.IsNull(Me.tableArtikel_KundenReservierung.IhrZeichenColumn)
+        End Function
+        
+        Public Sub SetIhrZeichenNull()
+            Me(Me.tableArtikel_KundenReservierung.IhrZeichenColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IsUnserZeichenNull() As Boolean
+            Return Me.IsNull(Me.tableArtikel_KundenReservierung.UnserZeichenColumn)
+        End Function
+        
+        Public Sub SetUnserZeichenNull()
+            Me(Me.tableArtikel_KundenReservierung.UnserZeichenColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IsBemerkungNull() As Boolean
+            Return Me.IsNull(Me.tableArtikel_KundenReservierung.BemerkungColumn)
+        End Function
+        
+        Public Sub SetBemerkungNull()
+            Me(Me.tableArtikel_KundenReservierung.BemerkungColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IsVerarbeitungshinweisNull() As Boolean
+            Return Me.IsNull(Me.tableArtikel_KundenReservierung.VerarbeitungshinweisColumn)
+        End Function
+        
+        Public Sub SetVerarbeitungshinweisNull()
+            Me(Me.tableArtikel_KundenReservierung.VerarbeitungshinweisColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IseMail_AbweichendNull() As Boolean
+            Return Me.IsNull(Me.tableArtikel_KundenReservierung.eMail_AbweichendColumn)
+        End Function
+        
+        Public Sub SeteMail_AbweichendNull()
+            Me(Me.tableArtikel_KundenReservierung.eMail_AbweichendColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IseMail_BENull() As Boolean
+            Return Me.IsNull(Me.tableArtikel_KundenReservierung.eMail_BEColumn)
+        End Function
+        
+        Public Sub SeteMail_BENull()
+            Me(Me.tableArtikel_KundenReservierung.eMail_BEColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IseMail_WENull() As Boolean
+            Return Me.IsNull(Me.tableArtikel_KundenReservierung.eMail_WEColumn)
+        End Function
+        
+        Public Sub SeteMail_WENull()
+            Me(Me.tableArtikel_KundenReservierung.eMail_WEColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IseMail_FMNull() As Boolean
+            Return Me.IsNull(Me.tableArtikel_KundenReservierung.eMail_FMColumn)
+        End Function
+        
+        Public Sub SeteMail_FMNull()
+            Me(Me.tableArtikel_KundenReservierung.eMail_FMColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IseMail_BE_sentNull() As Boolean
+            Return Me.IsNull(Me.tableArtikel_KundenReservierung.eMail_BE_sentColumn)
+        End Function
+        
+        Public Sub SeteMail_BE_sentNull()
+            Me(Me.tableArtikel_KundenReservierung.eMail_BE_sentColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IseMail_WE_sentNull() As Boolean
+            Return Me.IsNull(Me.tableArtikel_KundenReservierung.eMail_WE_sentColumn)
+        End Function
+        
+        Public Sub SeteMail_WE_sentNull()
+            Me(Me.tableArtikel_KundenReservierung.eMail_WE_sentColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IseMail_FM_sentNull() As Boolean
+            Return Me.IsNull(Me.tableArtikel_KundenReservierung.eMail_FM_sentColumn)
+        End Function
+        
+        Public Sub SeteMail_FM_sentNull()
+            Me(Me.tableArtikel_KundenReservierung.eMail_FM_sentColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IsArtBenachrichtigungNull() As Boolean
+            Return Me.IsNull(Me.tableArtikel_KundenReservierung.ArtBenachrichtigungColumn)
+        End Function
+        
+        Public Sub SetArtBenachrichtigungNull()
+            Me(Me.tableArtikel_KundenReservierung.ArtBenachrichtigungColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IsInfoFlagNull() As Boolean
+            Return Me.IsNull(Me.tableArtikel_KundenReservierung.InfoFlagColumn)
+        End Function
+        
+        Public Sub SetInfoFlagNull()
+            Me(Me.tableArtikel_KundenReservierung.InfoFlagColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IsAnrufenNull() As Boolean
+            Return Me.IsNull(Me.tableArtikel_KundenReservierung.AnrufenColumn)
+        End Function
+        
+        Public Sub SetAnrufenNull()
+            Me(Me.tableArtikel_KundenReservierung.AnrufenColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IsModusAbholscheinAusgabeNull() As Boolean
+            Return Me.IsNull(Me.tableArtikel_KundenReservierung.ModusAbholscheinAusgabeColumn)
+        End Function
+        
+        Public Sub SetModusAbholscheinAusgabeNull()
+            Me(Me.tableArtikel_KundenReservierung.ModusAbholscheinAusgabeColumn) = System.Convert.DBNull
+        End Sub
+        
     End Class
 
     <System.Diagnostics.DebuggerStepThrough()>  _

@@ -711,7 +711,7 @@ Public Class clsArtikelBest_Lieferbarkeitsabfrage
         Dim lngLfdNr As Integer
         Dim bleibtvorgemerkt As Boolean
 
-        Logging.Anlegen("BestellungAktualisieren - start", 2)
+        Belletra.Basis.Logging.Anlegen("BestellungAktualisieren - start", 2)
 
         ' A non-zero custom property lets lines marked Vormerken still receive remainder orders.
         ' Without the property the default is "0", so that is off. A non-numeric value makes CDbl
@@ -722,7 +722,7 @@ Public Class clsArtikelBest_Lieferbarkeitsabfrage
 
             'Meldeschlüssel und Liefermenge übertragen und bei Bedarf neue Reservierung
 
-            Logging.Anlegen("BestellungAktualisieren - ColCount: " & objCol.Count, 2)
+            Belletra.Basis.Logging.Anlegen("BestellungAktualisieren - ColCount: " & objCol.Count, 2)
 
             For lngLfdNr = 1 To objCol.Count
 
@@ -734,7 +734,7 @@ Public Class clsArtikelBest_Lieferbarkeitsabfrage
                     ' fails, the flag is already reset.
                     objItem.Geändert = False
 
-                    Logging.Anlegen("BestellungAktualisieren - MeldeschlüsselEintragen Ende", 2)
+                    Belletra.Basis.Logging.Anlegen("BestellungAktualisieren - MeldeschlüsselEintragen Ende", 2)
 
                     blnÜbertragen = True
                     ' The lookup is skipped when Best_VorgangNr is 0, so such a position counts as
@@ -789,7 +789,7 @@ Public Class clsArtikelBest_Lieferbarkeitsabfrage
 
                                 If objItem.LieferantNr <> 0 Then
 
-                                    Logging.Anlegen("BestellungAktualisieren - BestelleArtikel Start", 2)
+                                    Belletra.Basis.Logging.Anlegen("BestellungAktualisieren - BestelleArtikel Start", 2)
 
                                     ' Orders only the part that is not deliverable: asked 10,
                                     ' deliverable 6 gives a remainder order of 4. The existing
@@ -804,7 +804,7 @@ Public Class clsArtikelBest_Lieferbarkeitsabfrage
                                 RückLfdNr = objItem.Best_LfdNr
                             End If
 
-                            Logging.Anlegen("BestellungAktualisieren - BestelleArtikel Mitte", 2)
+                            Belletra.Basis.Logging.Anlegen("BestellungAktualisieren - BestelleArtikel Mitte", 2)
 
                             ' The existing line is cut down to the deliverable quantity. The
                             ' remainder lives in the order placed above.
@@ -857,7 +857,7 @@ Public Class clsArtikelBest_Lieferbarkeitsabfrage
 
                             tb_DBKundenReservierung = Nothing
 
-                            Logging.Anlegen("BestellungAktualisieren - BestelleArtikel Ende", 2)
+                            Belletra.Basis.Logging.Anlegen("BestellungAktualisieren - BestelleArtikel Ende", 2)
                         Else
 
                             '--Nicht bestellen, wenn Vormerken >1, aber den Rest teillieferbar und NURLIEFERBAR_ABFRAGE
@@ -869,11 +869,11 @@ Public Class clsArtikelBest_Lieferbarkeitsabfrage
                                 ' BestellMenge.
                                 If objItem.Vormerken = False Or bleibtvorgemerkt Then
 
-                                    Logging.Anlegen("BestellungAktualisieren - BestelleArtikel Start", 2)
+                                    Belletra.Basis.Logging.Anlegen("BestellungAktualisieren - BestelleArtikel Start", 2)
 
                                     ArtikelBestellungen.BestelleArtikel(objItem.Artikelident, objItem.LieferantNr, objItem.AnfrageMenge - objItem.MengeLieferbar, RückVorgangNr, RückLfdNr, objItem.AbholernameFürBestVorgang, objItem.Verlagsauslieferung, objItem.Vormerken, objItem.SofortAnfrageArtikel, 0, 0, objItem.Best_VorgangNr, objItem.Best_LfdNr, True, 0, "")
 
-                                    Logging.Anlegen("BestellungAktualisieren - BestelleArtikel Mitte", 2)
+                                    Belletra.Basis.Logging.Anlegen("BestellungAktualisieren - BestelleArtikel Mitte", 2)
 
                                     DBArtikelBestPosRow("Menge") = objItem.MengeLieferbar
                                     DBArtikelBestPosRow("Partie") = objItem.Partie
@@ -912,7 +912,7 @@ Public Class clsArtikelBest_Lieferbarkeitsabfrage
 
                                 End If
 
-                                Logging.Anlegen("BestellungAktualisieren - BestelleArtikel Ende", 2)
+                                Belletra.Basis.Logging.Anlegen("BestellungAktualisieren - BestelleArtikel Ende", 2)
 
                             Else
                                 ' Nothing is missing, so the line keeps the quantity that was
@@ -931,7 +931,7 @@ Public Class clsArtikelBest_Lieferbarkeitsabfrage
             Next
         End If
 
-        Logging.Anlegen("BestellungAktualisieren - Ende", 2)
+        Belletra.Basis.Logging.Anlegen("BestellungAktualisieren - Ende", 2)
 
     End Sub
     ''' <summary>

@@ -21,6 +21,7 @@ Public Class clsBratavanWebBestQuelle : Inherits clsWebBestQuelle
     ''' 0 means it is off.
     ''' </summary>
     Private bytSofortBeiImportZusammenfassen As Byte = 2
+    Private _Log As String = ""
 
     Public Overrides ReadOnly Property TabItemHeader() As String
         Get
@@ -58,8 +59,8 @@ Public Class clsBratavanWebBestQuelle : Inherits clsWebBestQuelle
             ' The setting is read from the settings store only on first access. A missing row
             ' counts as off.
             If bytSofortBeiImportZusammenfassen = 2 Then
-                Using A As New Belletra.Basis.tblVorgabenTableAdapters.VorgabenTableAdapter
-                    Dim B As Belletra.Basis.tblVorgaben.VorgabenDataTable = A.GetDataByFeldname(cBratavanWebShopGruppieren)
+                Using A As New Quatero.Basis.DataSets.tblVorgabenTableAdapters.VorgabenTableAdapter
+                    Dim B As Quatero.Basis.DataSets.tblVorgaben.VorgabenDataTable = A.GetDataByFeldname(cBratavanWebShopGruppieren)
                     If B.Rows.Count = 0 Then
                         bytSofortBeiImportZusammenfassen = 0
                     Else
@@ -77,8 +78,8 @@ Public Class clsBratavanWebBestQuelle : Inherits clsWebBestQuelle
             Return bytSofortBeiImportZusammenfassen = 1
         End Get
         Set(ByVal value As Boolean)
-            Using A As New Belletra.Basis.tblVorgabenTableAdapters.VorgabenTableAdapter
-                Dim B As Belletra.Basis.tblVorgaben.VorgabenDataTable = A.GetDataByFeldname(cBratavanWebShopGruppieren)
+            Using A As New Quatero.Basis.DataSets.tblVorgabenTableAdapters.VorgabenTableAdapter
+                Dim B As Quatero.Basis.DataSets.tblVorgaben.VorgabenDataTable = A.GetDataByFeldname(cBratavanWebShopGruppieren)
 
                 ' The cached value is updated before the store is written. A missing settings
                 ' row is created here rather than causing a failure.

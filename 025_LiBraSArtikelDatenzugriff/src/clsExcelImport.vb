@@ -758,7 +758,7 @@ Public Class clsExcelImport
     ''' or updated for every supplier number that did not find it.
     ''' </summary>
     Private Function ArtikelsatzPruefen(ByVal objR As tblTMPArtikel_Bestellung_Schnellerfassung.TMPArtikel_Bestellung_SchnellerfassungRow) As tblArtikel.ArtikelRow
-        Dim objEANPruefung As New Belletra.Basis.clsEAN
+        Dim objEANPruefung As New LiBraSBiblio.clsEAN
         Dim objArtikelsatz As tblArtikel.ArtikelRow
         Dim objArtikelsaetze As tblArtikel.ArtikelDataTable = Nothing
         Dim objArtikel_EinkaufsSaetze As tblArtikel_Einkauf.Artikel_EinkaufDataTable = Nothing

@@ -52,8 +52,8 @@ Public Class clsKNVWebBestQuelle
         Get
             ' Read once from the Vorgaben table; without a row the delimiter is a semicolon.
             If strDelimiter = "xxx" Then
-                Using TA As New Belletra.Basis.tblVorgabenTableAdapters.VorgabenTableAdapter
-                    Dim DT As Belletra.Basis.tblVorgaben.VorgabenDataTable = TA.GetDataByFeldname(cKNVWebShopDelimiter)
+                Using TA As New Quatero.Basis.DataSets.tblVorgabenTableAdapters.VorgabenTableAdapter
+                    Dim DT As Quatero.Basis.DataSets.tblVorgaben.VorgabenDataTable = TA.GetDataByFeldname(cKNVWebShopDelimiter)
                     If DT.Rows.Count = 0 Then
                         strDelimiter = ";"
                     Else
@@ -68,8 +68,8 @@ Public Class clsKNVWebBestQuelle
 
             strDelimiter = Value
             ' Inserts the setting row if missing, otherwise updates it.
-            Using TA As New Belletra.Basis.tblVorgabenTableAdapters.VorgabenTableAdapter
-                Dim DT As Belletra.Basis.tblVorgaben.VorgabenDataTable = TA.GetDataByFeldname(cKNVWebShopDelimiter)
+            Using TA As New Quatero.Basis.DataSets.tblVorgabenTableAdapters.VorgabenTableAdapter
+                Dim DT As Quatero.Basis.DataSets.tblVorgaben.VorgabenDataTable = TA.GetDataByFeldname(cKNVWebShopDelimiter)
                 If DT.Rows.Count = 0 Then
                     DT.AddVorgabenRow(cKNVWebShopDelimiter, strDelimiter)
                 Else

@@ -134,5 +134,21 @@ Namespace tblAdressenTableAdapters
             Return Me.Adapter.Update(dataRows)
         End Function
         
+        ' The Get forms of the name search (command 4) and the web-shop customer number search
+        ' (command 5).
+        Public Overridable Overloads Function GetDataByNamenFelderLike(ByVal Suchname1 As String, ByVal Suchname2 As String, ByVal Ort As String) As tblAdressen.AdressenDataTable
+            Dim dataTable As New tblAdressen.AdressenDataTable
+            Me.FillByNamenFelderLike(dataTable, Suchname1, Suchname2, Ort)
+            Return dataTable
+        End Function
+
+        Public Overridable Overloads Function GetDataByWebBestKundenNr(ByVal WebBestKundenNr As String) As tblAdressen.AdressenDataTable
+            Me.Adapter.SelectCommand = Me.CommandCollection(5)
+            Me.Adapter.SelectCommand.Parameters(0).Value = If(WebBestKundenNr Is Nothing, CObj(Global.System.DBNull.Value), WebBestKundenNr)
+            Dim dataTable As New tblAdressen.AdressenDataTable
+            Me.Adapter.Fill(dataTable)
+            Return dataTable
+        End Function
+
     End Class
 End Namespace

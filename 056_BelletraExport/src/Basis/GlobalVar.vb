@@ -210,5 +210,47 @@ Namespace Global.Belletra.Basis.Variables
             Return Variablen.getFirmierung
         End Function
 #End Region
+#Region "Bestellung"
+        ''' <summary>Address numbers of the two book wholesalers (the settings LiBraSBiblio reads too).</summary>
+        Public Shared ReadOnly Property KNV_AdressNr As Integer
+            Get
+                Return VorgabeInt.GetVorgabewert("KNOAdressNr", 80001)
+            End Get
+        End Property
+        Public Shared ReadOnly Property Bratavan_AdressNr As Integer
+            Get
+                Return VorgabeInt.GetVorgabewert("BratavanAdressNr", 80000)
+            End Get
+        End Property
+        ''' <summary>Orders are collected in a batch order instead of going out at once.</summary>
+        Public Shared ReadOnly Property BestellungInStapelbestellung As Boolean
+            Get
+                Return VorgabeBool.GetVorgabewert("BestellungInStapelbestellung", False)
+            End Get
+        End Property
+        Public Shared ReadOnly Property Artikel_DefaultWarenGruppe As String
+            Get
+                Return VorgabeStr.GetVorgabewert("DefaultWarenGruppe", "")
+            End Get
+        End Property
+        Public Shared ReadOnly Property Artikel_DefaultWarGrVerwenden As Boolean
+            Get
+                Return VorgabeBool.GetVorgabewert("DefaultWarGrVerw", True)
+            End Get
+        End Property
+        ''' <summary>Stores a setting under its name (read back by GetCustomPropertyDefault).</summary>
+        Public Shared Sub SetCustomProperty(Name As String, Wert As String)
+            VorgabeStr.SaveVorgabewert(Name, Wert)
+        End Sub
+        ''' <summary>VAT of a type (1 full, 2 reduced, others none); with MitEins the factor to add it (1.19).</summary>
+        Public Shared Function GetMWSTFaktor(ByVal MWST As Byte, Optional ByVal MitEins As Boolean = False) As Double
+            Dim Satz As Double
+            Select Case MWST
+                Case 1 : Satz = Mwst_Voll
+                Case 2 : Satz = Mwst_Halb
+            End Select
+            Return If(MitEins, 1 + Satz, Satz)
+        End Function
+#End Region
     End Class
 End Namespace

@@ -16,6 +16,7 @@ Namespace Global.Belletra.Basis
             POS
             DSFinVK
             HardwareModul
+            WebBestell
         End Enum
 
         ''' <summary>Level of an entry; the values are those of Quatero.Basis.ProgLog.Wichtigkeit, which takes them.</summary>

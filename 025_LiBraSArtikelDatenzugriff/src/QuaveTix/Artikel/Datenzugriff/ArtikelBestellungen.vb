@@ -455,8 +455,8 @@ L0:
                             Do While iBest <= AnzahlBestellnummern
                                 ' OptionaleWerte is walked from 1 to Count. The field index is
                                 ' compared with the matchcode tag without its leading "*".
-                                If ELSPos.OptionaleWerte.Items(iBest).FeldIndex = Mid(cBWA_MatchcodeZentrale, 2, 4) Then
-                                    MatchCode = ELSPos.OptionaleWerte.Items(iBest).FeldWert
+                                If ELSPos.OptionaleWerte.Items(iBest).Key = Mid(cBWA_MatchcodeZentrale, 2, 4) Then
+                                    MatchCode = ELSPos.OptionaleWerte.Items(iBest).Wert
                                     MatchCode = Replace(MatchCode, Chr(0), "", , , vbTextCompare)
                                     Using rsArtikelSuche As New tblArtikelTableAdapters.ArtikelTableAdapter
                                         'Hier sollten mittlerweile alle in der ERP enthaltenen  Artikel auf der lokalen DB eingetragen sein
@@ -501,7 +501,7 @@ L0:
                             ' The order number goes into the ISBN batch table only when it passes
                             ' the ISBN or the EAN check; any other value skips the insert.
                             If Not ELSPos.BestellNr.Trim = "" Then
-                                Dim rsBarcode As New Belletra.Basis.clsEAN
+                                Dim rsBarcode As New LiBraSBiblio.clsEAN
                                 If Not rsBarcode.ISBN_Ok(ELSPos.BestellNr) Then
                                     If rsBarcode.EAN_Ok(ELSPos.BestellNr) Then
                                     Else
@@ -584,8 +584,8 @@ SkipISBNAusELS:
                         IndexISBN13 = ELSPos.OptionaleWerte.Items.Count
                         iBest = 1
                         Do While iBest <= IndexISBN13
-                            If ELSPos.OptionaleWerte.Items(iBest).FeldIndex = "1023" Then
-                                rwTMPArtikel_Bestellung_Schnellerfassung.Item("Meldenummer") = ELSPos.OptionaleWerte.Items(iBest).FeldWert
+                            If ELSPos.OptionaleWerte.Items(iBest).Key = "1023" Then
+                                rwTMPArtikel_Bestellung_Schnellerfassung.Item("Meldenummer") = ELSPos.OptionaleWerte.Items(iBest).Wert
                                 Exit Do
                             End If
                             iBest = iBest + 1
