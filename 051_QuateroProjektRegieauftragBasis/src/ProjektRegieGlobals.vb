@@ -85,6 +85,10 @@ Public Class ProjektRegieGlobals
         LangtextUebernehmen = 512 '&H200
         AufmassSpalteUebernehmen = 1024 '&H400
         NACHTRKZ_Uebernehmen = 2048 '&H800 ACHTUNG!!! Dieser wert wird impliziert kopiert, er darf nicht fest gesetzt/abgefragt werden!
+        ' Regie copy flags (passed by the Regieauftrag, free bits above the copy options).
+        AmEndeEinfügenUndUmnummerieren = 4096 '&H1000
+        OptionFügeKapitelAnUeberschrift = 8192 '&H2000
+        VonProjekt_Rechnung_nach_Gutschrift = 16384 '&H4000
 
         'Alle direkt kopierten Spalten
         AllesKopieren = ZuGrKopieren + MultiVonQuelleKopieren + PreisProLohnminKopieren + KurztextUebernehmen + MaterialUebernehmen + LohnUebernehmen + DateilinksKopieren + LangtextUebernehmen + NACHTRKZ_Uebernehmen

@@ -16,6 +16,15 @@ Imports Quatero.Basis.Datenbank
 Public Class clsBaseProjektRegiePosition
     Inherits clsBasePosition
 
+    ''' <summary>
+    ''' Announces several changed properties at once, one PropertyChanged(Name) each.
+    ''' </summary>
+    Public Overloads Sub PropertyChanged(ByVal ParamArray Names() As String)
+        For Each Name As String In Names
+            PropertyChanged(Name)
+        Next
+    End Sub
+
     'Nicht über den Property Changed gebundene Daten
     Public dblLohnMinutenEigen As Double
     Public dblLohnMinutenFremd As Double

@@ -36,6 +36,8 @@ Implements INotifyPropertyChanged
         SachbearbeiterFehlerhaft = 2
         LaenderKZFehlerhaft = 3
         BankverbindungFehlt = 4
+        ' Projektauftrag writes the sender e-mail messages with number 4 as well.
+        eMailAbsenderFehlt = 4
         PLZFehlt = 5
         OrtFehlt = 6
         EigeneTelefonNrFehlt = 7

@@ -185,12 +185,12 @@ Partial Public Class clsKleinteilElementeCollection
     Public Function ArtikelBestellNrSuchen(ByVal HKZ As String, ByVal BestNr As String, ByVal LangtextLesen As Boolean, ByVal AlleHKZFallsNichtGefunden As Boolean, ByRef ColDateilinks As Collection) As ArtikelSuchSatz
         Dim objSuche As New Suche
 
-        objSuche.AufrufVonModul = Artikel.Daten.ArtikelSuchenStored.eAufrufModule.ProjektRegie
+        objSuche.AufrufVonModul = Artikel.Daten.ArtikelSuchenStored.eAufrufModule.Regie
         objSuche.HKZ = HKZ
-        objSuche.SuchIndex = ArtikelSuche.SuchIndexe.Bestellnummer
+        objSuche.SuchIndex = ArtikelSuche.SuchIndexe.cnstBestellNrSuche
         objSuche.LangTextLesen = LangtextLesen
         objSuche.Suchbegriff = BestNr
-        objSuche.Suchart = ArtikelSuchenStored.enumSuchRichtung.Gleich
+        objSuche.Suchart = ArtikelSuchenStored.enumSuchRichtung.Exakt
         objSuche.PreisPerBeruecksichtigen = True
 
         objSuche.StartSatzSuche(False)

@@ -275,7 +275,7 @@ Partial Public Class clsKleinteilElementeCollection
 	Private objProgressBar As VerarbeitungLaeuftFenster
 	Sub OpenProgressBar()
 		objProgressBar = VerarbeitungLaeuftFenster.Show(Me)
-		objProgressBar.Show()
+		CType(objProgressBar, System.Windows.Window).Show()
 	End Sub
 
 	Sub CloseProgressBar()

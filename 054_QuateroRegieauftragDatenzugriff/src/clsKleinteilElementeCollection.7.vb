@@ -499,7 +499,7 @@ L1:
                 Loop While ArtikelUGSLesen.Lesen("")
             End If
         Else
-            ArtikelUGSLesen.LeseArt = LeseArt.ID
+            ArtikelUGSLesen.LeseArt = LeseArt.ArtikelIdent
             For Each artID As Integer In ArtikelUGSID
                 ArtikelUGSLesen.ID = artID
                 If ArtikelUGSLesen.Lesen("") Then

@@ -32,7 +32,7 @@ Partial Public Class clsKleinteilElementeCollection
             Endung = clsBaseFileImportExport.GetDateityp(FileName)
             ' Doozer files bypass the interfaces. Without edit and append rights the drop is
             ' ignored without any message.
-            If Endung = clsBaseFileImportExport.TypSchnittstellendateiArt.DoozerKopf OrElse Endung = clsBaseFileImportExport.TypSchnittstellendateiArt.DoozerPositionen Then
+            If Endung = clsBaseFileImportExport.TypSchnittstellendateiArt.DoozerExcel OrElse Endung = clsBaseFileImportExport.TypSchnittstellendateiArt.DoozerCSV Then
                 ' Sonder-Funktion für den Doozer-Import
                 If AllowEdit AndAlso AllowPosAppend Then
                     DoozerArtikelImportieren(VorgabeStr.GetVorgabewert("DoozerHKZ", ""), EinfügenVor, Nothing, FileName)
@@ -275,7 +275,10 @@ Partial Public Class clsKleinteilElementeCollection
     ''' Converts an amount from the order's house currency to its print currency.
     ''' </summary>
     Public Function BetragInDruckwaehrung(B As Double, RundenAuf As Integer, Optional RundungsTabelleVerwenden As Boolean = False) As Double
-        Return WährungsUmrechnung.Umrechnen(B, Regieauftrag.Hauswaehrung, Regieauftrag.Druckwaehrung, RundenAuf, RundungsTabelleVerwenden)
+        Return WährungsUmrechnung.Umrechnen(B, CByte(Regieauftrag.Hauswaehrung), Regieauftrag.Druckwaehrung, RundenAuf, RundungsTabelleVerwenden)
+    End Function
+    Public Function BetragInDruckwaehrung(B As Double) As Double
+        Return WährungsUmrechnung.Umrechnen(B, CByte(Regieauftrag.Hauswaehrung), Regieauftrag.Druckwaehrung)
     End Function
 
     ''' <summary>
@@ -300,7 +303,7 @@ Partial Public Class clsKleinteilElementeCollection
 
                         ' An item listed in FahrtZone_Elemente under its HKZ and order number
                         ' counts as travel and is moved as well.
-                        If DLookUp("KopfNummer", "FahrtZone_Elemente", "HKZ='" & Replace(Pos.HKZ, "'", "''") & "' AND " & "BestellNr='" & Replace(Pos.BestellNummer, "'", "''") & "'") IsNot Nothing Then
+                        If SqlConnect.DLookUp("KopfNummer", "FahrtZone_Elemente", "HKZ='" & Replace(Pos.HKZ, "'", "''") & "' AND " & "BestellNr='" & Replace(Pos.BestellNummer, "'", "''") & "'") IsNot Nothing Then
                             ZuVerschieben.Add(Pos)
                         Else
                             ' This is set once a non-labour item follows a collected one,

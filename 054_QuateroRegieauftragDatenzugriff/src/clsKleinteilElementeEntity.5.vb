@@ -403,7 +403,7 @@ Partial Public Class clsKleinteilElementeEntity
             ' The group name is compared case-insensitively under Option Compare Text. If no group
             ' matches, only ZuschlGr changes.
             Dim zuschlagsgruppen = From zg As clsBaseZuschlaggruppe In Regieauftrag.ZuschlagGruppen
-                                   Where zg.Zuschlaggruppe = value
+                                   Where zg.Nummer = value
                                    Select zg
             If Not zuschlagsgruppen Is Nothing AndAlso zuschlagsgruppen.Count > 0 Then
                 Me.Multi = zuschlagsgruppen.First().Zuschlag

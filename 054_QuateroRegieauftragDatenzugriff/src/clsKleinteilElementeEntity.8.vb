@@ -173,7 +173,7 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
                         KalkDetails_NachMWST(P.MWSTID).MWSTID = P.MWSTID
                     End If
                     ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(KalkDetails_NachMWST(P.MWSTID), P.KalkDetails * P.AktAnzeigeMenge, ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren, True, False, True, True, True)
-                    If KalkDetailsPaketAnfangPos_NachMWST(P.MWSTID) Is Nothing Then KalkDetailsPaketAnfangPos_NachMWST(P.MWSTID) = New clsKalkulationDetails(P)
+                    If KalkDetailsPaketAnfangPos_NachMWST(P.MWSTID) Is Nothing Then KalkDetailsPaketAnfangPos_NachMWST(P.MWSTID) = New clsKalkulationDetails(P.MWSTID, P)
                     ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(KalkDetailsPaketAnfangPos_NachMWST(P.MWSTID), P.KalkDetails * P.AktAnzeigeMenge, ProjektRegieauftrag.Basis.clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren, True, False, True, True, True)
                 End If
                 ' The end line is included before the loop stops.

@@ -38,7 +38,7 @@ Public Class clsKleinteilKopfCollection
         ' table order.
         Me.Clear()
         For Each objRow As KleinteilKopfRow In objTable.Rows
-            Me.Add(New clsKleinteilKopfEntity(objRow))
+            Me.Add(New clsKleinteilKopfEntity(Nothing, objRow))
         Next
     End Sub
 

@@ -74,7 +74,7 @@ Partial Public Class clsRegieauftrag
                     blnGefunden = False
                     For Each ObjMwstSatz As tblKleinteil_MWSTSaetze.Kleinteil_MWSTSaetzeRow In objTableAuftragMWSTSaetze.Rows
                         If obj.ID = ObjMwstSatz.MWSTID Then
-                            Dim objClass As New clsRegieMWSTSatz(ObjMwstSatz, GlobaleVorgaben.MWSTSatzBez(ObjMwstSatz.MWSTID))
+                            Dim objClass As New clsRegieMWSTSatz(ObjMwstSatz, GlobaleVorgaben.MWSTSatz(ObjMwstSatz.MWSTID).Bezeichnung)
                             If objClass.ID = 1 Then
                                 ' For ID 1 the order's UST always overrides the stored rate in the
                                 ' list entry.
@@ -194,13 +194,13 @@ Partial Public Class clsRegieauftrag
     Public Property InTerminplanerAnzeigen As Boolean
         Get
             ' Not cached: each read asks the scheduler provider again.
-            Return tpProjektObjektProvider.IsProjektInTerminplaner(AuftragNr, tpProjektObjektProvider.ProjektArt.Regieauftrag)
+            Return tpProjektObjektProvider.IsProjektInTerminplaner(AuftragNr, tpProjektObjektProvider.ProjektArt.V)
         End Get
         Set(value As Boolean)
             If value Then
-                tpProjektObjektProvider.ProjektInTerminplanerEinblenden(AuftragNr, tpProjektObjektProvider.ProjektArt.Regieauftrag)
+                tpProjektObjektProvider.ProjektInTerminplanerEinblenden(AuftragNr, tpProjektObjektProvider.ProjektArt.V)
             Else
-                tpProjektObjektProvider.ProjektInTerminplanerAusblenden(AuftragNr, tpProjektObjektProvider.ProjektArt.Regieauftrag)
+                tpProjektObjektProvider.ProjektInTerminplanerAusblenden(AuftragNr, tpProjektObjektProvider.ProjektArt.V)
             End If
             PropertyChanged("InTerminplanerAnzeigen")
         End Set
@@ -276,7 +276,7 @@ Partial Public Class clsRegieauftrag
                 Dim objTable As tblKleinteil_Projekt_Verrechnung.Kleinteil_Projekt_VerrechnungDataTable
                 objTable = ta.GetDataByKopfNummer(AuftragNr)
                 If objTable.Rows.Count > 0 AndAlso
-                    objTable(0).Herkunft = clsRegieauftrag.VorgangArt Then
+                    objTable(0).Herkunft = Me.VorgangArt Then
                     Return objTable(0).KopfNummer
                 End If
             End Using

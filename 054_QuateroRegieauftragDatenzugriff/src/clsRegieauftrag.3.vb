@@ -46,7 +46,7 @@ Partial Public Class clsRegieauftrag
         Const RamNameSpace As String = "urn:un:unece:uncefact:data:standard:ReusableAggregateBusinessInformationEntity:100"
         Const UdtNameSpace As String = "urn:un:unece:uncefact:data:standard:UnqualifiedDataType:100"
         Dim _VertretenDurch As String
-        Dim _Kleinteile As clsKleinteilElementeCollection = Me.Item(AuftragStatus, SonstKey)
+        Dim _Kleinteile As clsKleinteilElementeCollection = Me.PositionenZuStatus(AuftragStatus, SonstKey)
         Dim ISOMengenEinheit As New clsISOMengeneinheiten
         Dim TmpRegieDrucktabelleDaten As tblTmpRegieDrucktabelle.TmpRegieDrucktabelleDataTable = Nothing
         ' Prices are calculated in the print currency, which is the currency passed as

@@ -393,7 +393,7 @@ Partial Public Class clsRegieauftrag : Implements INotifyPropertyChanged, IProje
                                 ' The billed quantity unit comes from Einheit through a
                                 ' different code list than the price basis, with "stk" used
                                 ' when Einheit is empty.
-                                clsXMLObjectPropertyConnector.SetAttribute(currentNode.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:BilledQuantity", FormatBetrag(vorzeichen * element.ZUGFeRD_Menge, 4))), "unitCode", masseinheiten.GetZUGFeRDMasseinheit(NZ(element.Einheit, "stk")))
+                                clsXMLObjectPropertyConnector.SetAttribute(currentNode.AppendChild(clsXMLObjectPropertyConnector.CreateTextNode(doc, "ram:BilledQuantity", FormatBetrag(vorzeichen * element.ZUGFeRD_Menge, 4))), "unitCode", masseinheiten.GetZUGFeRDMasseinheit(UtilString.NZ(element.Einheit, "stk")))
                             End If
 
                             currentNode = positionKnoten.AppendChild(doc.CreateElement("ram:SpecifiedSupplyChainTradeSettlement", nsRam))

@@ -179,12 +179,12 @@ Partial Public Class clsRegieauftrag
             Dim iDefaultColor As Integer
             If RegistryBool.GetSetting(RegistrySection.EvrovanRegie, "FormularHinergrundFarbverlauf", False) Then
                 iDefaultColor = RegistryInt.GetSetting(RegistrySection.EvrovanRegie, "FormularFarbeVon", 15329769)
-                objAnzeigeFarben(10) = WPF.WPFTools.GetWPFColor(iDefaultColor)
+                objAnzeigeFarben(10) = WPF.VisualTools.GetWPFColor(iDefaultColor)
                 iDefaultColor = RegistryInt.GetSetting(RegistrySection.EvrovanRegie, "FormularFarbeBis", 15329769)
-                objAnzeigeFarben(11) = WPF.WPFTools.GetWPFColor(iDefaultColor)
+                objAnzeigeFarben(11) = WPF.VisualTools.GetWPFColor(iDefaultColor)
             Else
                 iDefaultColor = RegistryInt.GetSetting(RegistrySection.EvrovanRegie, "Formularfarbe", 15329769)
-                objAnzeigeFarben(10) = WPF.WPFTools.GetWPFColor(iDefaultColor)
+                objAnzeigeFarben(10) = WPF.VisualTools.GetWPFColor(iDefaultColor)
             End If
 
             Dim TableAdapter As New DataSets.tblVorgabenTableAdapters.VorgabenTableAdapter
@@ -195,7 +195,7 @@ Partial Public Class clsRegieauftrag
             Q = TableAdapter.GetDataByFeldnameLike("Farbe%")
             For Each rdq In Q.Rows
                 ' Wert must be numeric text or CInt throws and stops the loading.
-                wc = WPF.WPFTools.GetWPFColor(CInt(rdq.Wert))
+                wc = WPF.VisualTools.GetWPFColor(CInt(rdq.Wert))
                 ' As the file uses Option Compare Text, field names match here without regard to
                 ' case.
                 Select Case rdq("Feldname")

@@ -93,7 +93,7 @@ Partial Public Class clsRegieauftrag
         If typAdr IsNot Nothing Then
 
             With typAdr
-                UseArbeitswerte = (.ArbeitszeitArt = AdrArbeitszeitArt.genauAbrechnen)
+                UseArbeitswerte = (.ArbeitszeitArt = AdrArbeitszeitArt.Nach_Arbeitswerte_abrechnen)
 
                 ' Each address value is used only when above 0. Zero or negative falls back to
                 ' the global default.
@@ -167,10 +167,10 @@ Partial Public Class clsRegieauftrag
 
                 ' This overrides the value set at the top. keineAenderung takes the order
                 ' default; any other kind bills exactly only for genauAbrechnen.
-                If .ArbeitszeitArt = AdrArbeitszeitArt.keineAenderung Then
+                If .ArbeitszeitArt = AdrArbeitszeitArt.Ueber_Vorgabewerte_steuern Then
                     UseArbeitswerte = ProjektRegieVorgaben.AUFTR_UseArbeitswerte
                 Else
-                    UseArbeitswerte = (.ArbeitszeitArt = AdrArbeitszeitArt.genauAbrechnen)
+                    UseArbeitswerte = (.ArbeitszeitArt = AdrArbeitszeitArt.Nach_Arbeitswerte_abrechnen)
                 End If
                 RegieDaten.SonderBemerkung = .ExterneBemerkung
 

@@ -558,13 +558,13 @@ Public Class evrovanRegieauftrag
 
 
             Dim SuchRg As New Quatero.Artikel.Suchen.Suche
-            SuchRg.AufrufVonModul = Quatero.Artikel.Daten.ArtikelSuchenStored.eAufrufModule.ProjektRegieauftrag
-            SuchRg.SuchIndex = Quatero.Artikel.Daten.ArtikelSuche.SuchIndexe.ArtikelNummerSuche
+            SuchRg.AufrufVonModul = Quatero.Artikel.Daten.ArtikelSuchenStored.eAufrufModule.Regie
+            SuchRg.SuchIndex = Quatero.Artikel.Daten.ArtikelSuche.SuchIndexe.cnstArtikelNrSuche
             SuchRg.PreisPerBeruecksichtigen = True
             SuchRg.LangTextLesen = True
             SuchRg.RohstoffeLesen = True
             SuchRg.MitKupfer = False
-            SuchRg.Suchart = Quatero.Artikel.Daten.ArtikelSuchenStored.enumSuchRichtung.NurMassgenau
+            SuchRg.Suchart = Quatero.Artikel.Daten.ArtikelSuchenStored.enumSuchRichtung.Exakt
 
             ' Positionen verarbeiten
             For Each myDetailRow In myWarenkorbDetails
@@ -846,6 +846,7 @@ Public Class evrovanRegieauftrag
                     myTMPClientAUsstattungsRow.Wert = FldValue
 
                     myTMPClientAUsstattungsRow.AusBezeichnung = Microsoft.VisualBasic.Left(UtilString.NZ(Quatero.Basis.Datenbank.SqlConnect.DLookUp("MakroID", "KD_Anlagen", ContractID)), 20)
+                    DTAusstattung.AddTMPPDA_Auswahl_AusstattungRow(myTMPClientAUsstattungsRow)
 
                 Next
 
