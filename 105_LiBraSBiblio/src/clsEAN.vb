@@ -352,4 +352,68 @@ Public Class clsEAN
     Public Sub New(ByVal S As String)
         MyBase.New(S)
     End Sub
+
+    ' Kinds of number WhichKey returns; Serien_Nummer (10) and Warengruppe (13) are also the ISBN-10
+    ' and EAN-13 lengths.
+    Private Const Serien_Nummer As Integer = 10
+    Private Const ISSN_Nummer As Integer = 11
+    Private Const EAN_mit_ISSN_Nummer As Integer = 12
+    Private Const Warengruppe As Integer = 13
+
+    ''' <summary>
+    ''' Tells which kind of number NR is: 1 ISBN, 2 EAN, 4 ISBN in EAN-13 (978/979), 11 ISSN,
+    ''' 12 ISSN in EAN-13 (419/977), 0 unknown.
+    ''' </summary>
+    Public Function WhichKey(ByRef NR As Object, Optional ByVal Liefer0BeiUnbekannt As Boolean = False) As Integer
+        ' Ermittlung anhand der Zeichenfolge, welche Nummer übergeben wurde
+        Dim i As String
+
+        ' 0 is returned when no branch matches, including for an empty value.
+        WhichKey = 0
+        If nz(NR, "") <> "" Then
+            i = CStr(NR)
+            ' Einheitliches Entfernen des Mittelstriches
+            i = Replace(i, "-", "")
+
+            ' Hyphens are stripped first, so "3-16-148410-0" counts as 10 characters and reaches
+            ' the ISBN check.
+            If Len(i) = Serien_Nummer Then
+                ' Serien Nr
+                If ISBN_Ok(i, "") Then WhichKey = 1  ' ISBN
+            ElseIf Len(i) = 8 Or Len(i) = Warengruppe Then
+                ' ISSN-Nummer
+                If Mid(i, 1, 3) = "978" And Len(i) = 13 Then
+                    ' Prefixes are tested before EAN_Ok, so any 13-digit number starting 978 or 979
+                    ' returns 4 without a checksum test.
+                    WhichKey = 4   ' ISBN in EAN 13
+                ElseIf Mid(i, 1, 3) = "979" And Len(i) = 13 Then
+                    WhichKey = 4   ' ISBN in EAN 13
+                ElseIf Mid(i, 1, 3) = "419" And Len(i) = 13 Then
+                    WhichKey = EAN_mit_ISSN_Nummer   ' 41923-50
+                ElseIf Mid(i, 1, 3) = "977" And Len(i) = Warengruppe Then
+                    WhichKey = EAN_mit_ISSN_Nummer
+                ElseIf EAN_Ok(i, "") Then
+                    ' EAN
+                    WhichKey = 2
+                ElseIf Len(i) = 8 Then
+                    ' ISSN-Nummer
+                    If ISSN_Ok(i, "") Then WhichKey = ISSN_Nummer
+                End If
+            ElseIf IsNumeric(Left(CStr(NR), 1)) And InStr(CStr(NR), "-") = 1 Or _
+              (IsNumeric(Left(CStr(NR), 1)) And InStr(CStr(NR), "-") = 2) Then
+                ' Serien Nummer Anbieter Ungleich Galrivik
+                ' Ehemalse EAN_mit_WarengruppenEAN
+                WhichKey = 1
+
+            ElseIf Left(CStr(NR), 3) = "978" Then
+                ' ISBN
+                WhichKey = 2
+            End If
+        End If
+    End Function
+
+    ''' <summary>The ISBN or EAN with its usual hyphens (modArtikel.FormatISBN).</summary>
+    Public Function FormatISBN(ByVal S As String) As String
+        Return modArtikel.FormatISBN(S)
+    End Function
 End Class

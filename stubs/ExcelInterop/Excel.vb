@@ -103,10 +103,9 @@ Namespace Global.Microsoft.Office.Interop.Excel
         Friend Owner As Workbooks
         Public Property FullName As String
 
-        ''' <summary>A workbook holds one sheet: any index gives it.</summary>
-        Public ReadOnly Property Worksheets(ByVal Index As Object) As Worksheet
+        Public ReadOnly Property Worksheets As Sheets
             Get
-                Return Sheet
+                Return New Sheets(Sheet)
             End Get
         End Property
 
@@ -148,6 +147,27 @@ Namespace Global.Microsoft.Office.Interop.Excel
             End Using
             FullName = Filename
         End Sub
+    End Class
+
+    ''' <summary>A workbook's sheets: Worksheets(Index) gives one, For Each goes through them.</summary>
+    Public Class Sheets
+        Implements IEnumerable
+        Private ReadOnly m_Sheet As Worksheet
+
+        Friend Sub New(ByVal Sheet As Worksheet)
+            m_Sheet = Sheet
+        End Sub
+
+        ''' <summary>A workbook holds one sheet: any index gives it.</summary>
+        Default Public ReadOnly Property Item(ByVal Index As Object) As Worksheet
+            Get
+                Return m_Sheet
+            End Get
+        End Property
+
+        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return {m_Sheet}.GetEnumerator()
+        End Function
     End Class
 
     Public Class Worksheet

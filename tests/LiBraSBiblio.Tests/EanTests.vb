@@ -33,4 +33,14 @@ Public Class EanTests
         Assert.Equal("316148410X", New clsEAN("9783161484100").GetISBN())
         Assert.Equal("", New clsEAN("3161484100").GetISBN())
     End Sub
+
+    <Theory>
+    <InlineData("3-16-148410-X", 1)>
+    <InlineData("3161484100", 0)>
+    <InlineData("9783161484100", 4)>
+    <InlineData("4006381333931", 2)>
+    <InlineData("4006381333932", 0)>
+    Public Sub NummernartWirdErkannt(nr As String, art As Integer)
+        Assert.Equal(art, New clsEAN().WhichKey(nr, False))
+    End Sub
 End Class
