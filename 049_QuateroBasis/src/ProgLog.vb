@@ -153,6 +153,7 @@ Public Class ProgLog
         Werkzeugverwaltung = 26
         MobZeitErf = 28
         StammdatenAbgleich_Dienst = 29
+        evrovanManuellerAufruf = 30
     End Enum
 
     Public Enum Wichtigkeit

@@ -60,6 +60,31 @@ Public Class evrovanProjektauftrag
         RegieGarantie = 10
         RegieStorno = 11
         MaxRegieStatus = 8
+        ' Further Regie documents, numbered after RegieStorno.
+        Teilrechnung = 12
+        Wartungsgutschrift = 13
+        AuftragAnzahlung = 14
+        Werbemittel = 15
+        Archiv = 16
+        ' Project counterparts of Regie documents for printing, continuing the steps of 10.
+        ProjektArbeitsauftrag = 90
+        ProjektSammelrechnung = 100
+        ProjektWartungsauftrag = 110
+        ProjektWartungsrechnung = 120
+        ' Processing states of a Regie order.
+        Eingabe = 201
+        Druck = 202
+        ArtikelBestellen = 203
+        Teillieferung = 204
+        AGegegangen = 205
+        Fertig = 206
+        Abgabe = 207
+        Abgabe_Gesendet = 208
+        ' Kinds of a Regie order (Art).
+        ungebuchter_Festauftrag = 301
+        gebuchter_Festauftrag = 302
+        gebuchter_Spontanauftrag = 303
+        Pinnwand_Auftrag = 304
     End Enum
 
     ''' <summary>
