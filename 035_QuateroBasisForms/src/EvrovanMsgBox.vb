@@ -219,7 +219,7 @@ Public Class EvrovanMsgBox
     End Sub
 
     'alternative zu dlg.ShowDialog
-    Public Shared Shadows Function Show(ByVal MsgText As String, ByVal BoxStyle As EvrovanMsgBoxStyle) As EvrovanMsgBoxResult
+    Public Shared Shadows Function Show(ByVal MsgText As String, Optional ByVal BoxStyle As EvrovanMsgBoxStyle = EvrovanMsgBoxStyle.ButtonOKOnly) As EvrovanMsgBoxResult
         ' Passes no caller name, so the constructor defaults to "FormName": no stored answer is
         ' read and none is saved. The same holds for the next three overloads.
         Dim dialog As New EvrovanMsgBox(MsgText, BoxStyle)

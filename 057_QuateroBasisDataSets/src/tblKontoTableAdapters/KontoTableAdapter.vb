@@ -7,7 +7,7 @@ Namespace Global.Quatero.Basis.DataSets.tblKontoTableAdapters
 
         Private Const SelectText As String = "SELECT ID, Konto, Bezeichnung FROM dbo.Konto"
 
-        Public Property Connection As System.Data.SqlClient.SqlConnection = New System.Data.SqlClient.SqlConnection(Global.Quatero.ProjektRegieauftrag.Basis.My.MySettings.Default.DBConnect)
+        Public Property Connection As System.Data.SqlClient.SqlConnection = New System.Data.SqlClient.SqlConnection(Global.Quatero.Basis.DataSets.My.MySettings.Default.DBConnect)
         Public Property ClearBeforeFill As Boolean = True
 
         Public Overridable Function Fill(ByVal dataTable As tblKonto.KontoDataTable) As Integer
