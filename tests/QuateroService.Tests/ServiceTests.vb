@@ -1,4 +1,3 @@
-Imports System.ServiceModel
 Imports Quatero.Basis
 Imports Quatero.Basis.Registry
 Imports Quatero.Basis.Vorgaben
@@ -16,10 +15,6 @@ Public Class ServiceTests
     Public Sub New(server As ServerFixture)
         App.IsTest = True
     End Sub
-
-    Private Shared Function Binding() As BasicHttpBinding
-        Return New BasicHttpBinding(BasicHttpSecurityMode.None)
-    End Function
 
     <Fact>
     Public Sub NewOrdersAreParkedAndConfirmedSoTheyAreNoLongerNew()
@@ -69,17 +64,17 @@ Public Class ServiceTests
     End Sub
 
     <Fact>
-    Public Sub ASupportRecordIsSentAndAnUnknownKeyIsRefused()
+    Public Sub TheSupportRecordIsSentWithTheCompanyDataAndAnUnknownKeyIsRefused()
         Using server As New SupportInfoServer("YOUR_APPLICATION_KEY")
-            Dim ws As New EvrovanSupportInfo.SupportInfoSoapClient(Binding(), New EndpointAddress(server.Url))
-            Dim info As New EvrovanSupportInfo.SupportInformation With {.KdNr_Evrovan = 4711, .Computername = "PC-7",
-                .KdInfo = New EvrovanSupportInfo.SupportInformationKunde With {.FirmendatenInfo = New EvrovanSupportInfo.SupportInformationKundeFirmendaten With {.Name = "Berg Haustechnik"}}}
+            RegistryStr.SaveSetting(RegistrySection.Lokal, "EvrovanSupportInfo_Url", server.Url)
+            VorgabeInt.SaveVorgabewert("EvrovanKundenNr", 4711)
+            VorgabeStr.SaveVorgabewert("FIRMA_Name", "Berg Haustechnik")
+            Dim provider As New SupportInfoProvider
 
-            Dim ok = ws.SendSupportInformation(New EvrovanWebserviceManager.Identification With {.ApplicationKey = "YOUR_APPLICATION_KEY"}, info, Nothing)
-            Dim fremd = ws.SendSupportInformation(New EvrovanWebserviceManager.Identification With {.ApplicationKey = "anders"}, info, Nothing)
+            Assert.True(provider.SendSupportInformation())
+            provider.ApplicationKey = "anders"
+            Assert.False(provider.SendSupportInformation())
 
-            Assert.Equal(0, ok.ErrCode)
-            Assert.Equal(1, fremd.ErrCode)
             Dim empfangen = server.Empfangen.Single().Descendants().Select(Function(e) e.Value).ToList()
             Assert.Contains("Berg Haustechnik", empfangen)
             Assert.Contains("4711", empfangen)
@@ -89,13 +84,19 @@ Public Class ServiceTests
     <Fact>
     Public Sub TheRegistrationServiceRefusesAndTheLicenceStaysMissing()
         Using server As New RegistrierungServer()
-            Dim ws As New EvrovanRegistrierung.RegistrierungSoapClient(Binding(), New EndpointAddress(server.Url))
-            Dim id As New EvrovanRegistrierung.Identification With {.ApplicationKey = "YOUR_APPLICATION_KEY", .KdNr = 4711, .KdKey = "AAAAA-BBBBB-CCCCC-DDDDD-EEEEE"}
+            RegistryStr.SaveSetting(RegistrySection.Lokal, "EvrovanRegService_Url", server.Url)
+            VorgabeInt.SaveVorgabewert("EvrovanRegService_KdNr", 4711)
+            VorgabeStr.SaveVorgabewert("EvrovanRegService_KdKey", "AAAAA-BBBBB-CCCCC-DDDDD-EEEEE")
+            Dim provider As New RegServiceProvider
 
-            Dim info = ws.GetInformation(id)
-            Assert.True(info.ErrCode > 0)
-            Assert.Null(info.RegistrationKey)
-            Assert.True(ws.GetKundenModule(id).ErrCode > 0)
+            ' The status report at the program's start, then the registration dialog's load, whose
+            ' refusal is shown in a message box (closed here).
+            Assert.False(provider.StatusMelden())
+            Dim timer As New Timer With {.Interval = 50}
+            AddHandler timer.Tick, Sub() Application.OpenForms.Cast(Of Form)().LastOrDefault()?.Close()
+            timer.Start()
+            Assert.False(provider.LoadRegistrierung())
+            timer.Stop()
             Assert.Equal({"4711", "4711"}, server.Anfragen)
 
             ' What the main program's licence check reads: no registration key, no workplaces.
