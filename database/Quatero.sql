@@ -4340,7 +4340,7 @@ CREATE TABLE [dbo].[KleinteilElemente] (
     [Kennung] SMALLINT NULL,
     [PaketPreis] FLOAT NULL,
     [Para35Anteil] FLOAT NULL,
-    [Zeitmarke] ROWVERSION NOT NULL,
+    [Zeitmarke] ROWVERSION     NULL,
     [Brutto] FLOAT NULL,
     [TerminLfdNr] NVARCHAR(MAX) NULL,
     CONSTRAINT [PK_KleinteilElemente] PRIMARY KEY ([KopfNummer], [LaufendeNummer])
@@ -4516,7 +4516,7 @@ CREATE TABLE [dbo].[KleinteilKopf] (
     [Vor_ExterneBemerkungDrucken] BIT NULL,
     [Vor_TeilRechnungMitMwst] BIT NULL,
     [Vor_Druckvorlage] INT NULL,
-    [Zeitmarke] ROWVERSION NOT NULL,
+    [Zeitmarke] ROWVERSION     NULL,
     [Zeitspanne] NVARCHAR(MAX) NULL,
     [MobilErfasst] BIT NULL,
     [ZuschlagMulti] FLOAT NULL,
@@ -4943,4 +4943,17 @@ GO
 IF OBJECT_ID('KT_ErteiltNamen') IS NULL
 CREATE TABLE [dbo].[KT_ErteiltNamen] (
     [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Name] NVARCHAR(100) NULL);
+GO
+-- KleinteilElemente_Lagerbuchung (054_QuateroRegieauftragDatenzugriff): the stock bookings (PK of
+-- Lagerbewegungsdaten) made for the lines (LfdZaehler) of a small order; removed with the order.
+IF OBJECT_ID(N'dbo.KleinteilElemente_Lagerbuchung') IS NULL
+CREATE TABLE [dbo].[KleinteilElemente_Lagerbuchung] (
+    [AuftragNr] nvarchar(50) NOT NULL, [LfdZaehler] int NOT NULL, [PK] int NOT NULL);
+GO
+-- KT_ABA_Notebook (023 KT_ABA_Notebook, removed with the order by 054): the equipment and
+-- measurement data of a small order handed to the notebook, as XML.
+IF OBJECT_ID(N'dbo.KT_ABA_Notebook') IS NULL
+CREATE TABLE [dbo].[KT_ABA_Notebook] (
+    [AuftragGUID] nvarchar(50) NOT NULL PRIMARY KEY, [KopfNummer] nvarchar(50) NULL,
+    [AusstattungXML] nvarchar(max) NULL, [MesswerteXML] nvarchar(max) NULL);
 GO

@@ -102,6 +102,8 @@ Imports Quatero.Basis.Datentypen
     ''' IsGesamtkalkulation and LohnEKSchnitt allow for.
     ''' </summary>
     <Xml.Serialization.XmlIgnore()> Public Overridable Property ParentPos As clsBaseProjektRegiePosition
+    ''' <summary>The final-invoice total line whose VAT is printed; the line sets it when it is recalculated. Not written to XML.</summary>
+    <Xml.Serialization.XmlIgnore()> Public Property ManuellerRechAbschluss_MWSTAusgabe As clsBaseProjektRegiePosition
     Private dblEingabeSkontoProzent? As Double = Nothing
     ''' <summary>
     ''' The discount as entered, kept as a fraction with four decimals: entering 2.5 stores 0.025

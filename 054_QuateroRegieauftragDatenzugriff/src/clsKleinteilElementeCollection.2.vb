@@ -196,7 +196,7 @@ Partial Public Class clsKleinteilElementeCollection
         objSuche.StartSatzSuche(False)
         ' A hit counts only if the first record carries exactly the requested HKZ and BestellNr.
         ' With Option Compare Text these string comparisons ignore case.
-        If objSuche.MultiSearchDefinitionModel IsNot Nothing AndAlso objSuche.AnzahlSaetze > 0 AndAlso objSuche.ArtikelSatz.HKZ = HKZ AndAlso objSuche.ArtikelSatz.BestellNr = BestNr Then
+        If objSuche.ArtikelSatz IsNot Nothing AndAlso objSuche.AnzahlSaetze > 0 AndAlso objSuche.ArtikelSatz.HKZ = HKZ AndAlso objSuche.ArtikelSatz.BestellNr = BestNr Then
             ' ColDateilinks is only assigned on a hit; otherwise the caller's value is left as it
             ' was.
             If objSuche.DateiLinks IsNot Nothing Then ColDateilinks = objSuche.DateiLinks.colArtikel_Bilder

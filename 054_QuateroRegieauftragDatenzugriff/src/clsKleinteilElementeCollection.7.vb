@@ -485,11 +485,11 @@ L1:
         ArtikelUGSLesen.opt_Sortierung = "ID"
         If ArtikelUGSID Is Nothing Then
             ' The first read fetches only the fields needed for the list.
-            ArtikelUGSLesen.LeseArt = LeseArt.Einzelsatz 'Listenauszug bzw nur notwendige Datenfelder Lesen
+            ArtikelUGSLesen.LeseArt = LeseArt.Erster 'Listenauszug bzw nur notwendige Datenfelder Lesen
             If ArtikelUGSLesen.Lesen("") Then
                 Do
                     ' Every later read fetches all fields.
-                    ArtikelUGSLesen.LeseArt = LeseArt.WarenKorb 'alle Datenfelder lesen
+                    ArtikelUGSLesen.LeseArt = LeseArt.Naechster 'alle Datenfelder lesen
                     ArtikelUGSEntity = CreatePosition(False)
                     ArtikelUGSEntity.ReadFromArtikel(ArtikelUGSLesen, ArtikelUGSLesen.UnterArtikel.colUnterArtikel, ArtikelUGSLesen.DateiLinks.colArtikel_Bilder, ArtikelUGSLesen.Rohstoffe.colArtikel_Rohstoffe, True, True, True)
                     ArtikelUGSCol.Add(ArtikelUGSEntity)

@@ -36,13 +36,15 @@ Partial Public Class clsKleinteilElementeEntity : Inherits clsBaseProjektRegiePo
         End Set
     End Property
 
+    ' The order's lines are an ObservableCollection, no clsBasePositionCollection: the base's
+    ' property can't hold them, so the line keeps its own reference.
+    Private objParentKleinteilCollection As clsKleinteilElementeCollection
     Public Shadows Property ParentPositionCollection As clsKleinteilElementeCollection
         Get
-            ' CType throws InvalidCastException if the base holds a collection of another type.
-            Return CType(MyBase.ParentPositionCollection, clsKleinteilElementeCollection)
+            Return objParentKleinteilCollection
         End Get
         Set(value As clsKleinteilElementeCollection)
-            MyBase.ParentPositionCollection = value
+            objParentKleinteilCollection = value
         End Set
     End Property
 

@@ -123,13 +123,13 @@ Partial Public Class clsKleinteilElementeEntity
             End Using
         End If
 
-        Dim Rows As Artikel_Bilder.Artikel_BilderDataTable
+        Dim Rows As tblArtikel_Bilder.Artikel_BilderDataTable
 
-        Using ta As New Artikel_BilderTableAdapters.Artikel_BilderTableAdapter
+        Using ta As New tblArtikel_BilderTableAdapters.Artikel_BilderTableAdapter
             Rows = ta.GetDataByHKZ_BestellNr(Me.HKZ, Me.BestellNummer)
         End Using
 
-        For Each r As Artikel_Bilder.Artikel_BilderRow In Rows.Rows
+        For Each r As tblArtikel_Bilder.Artikel_BilderRow In Rows.Rows
             Dim obj As clsKT_Positionen_DateilinksEntity
 
             ' Either way the link ends up with a table row. A row created here is added to the

@@ -274,8 +274,8 @@ Partial Public Class clsKleinteilElementeEntity
     ''' values.
     ''' </summary>
     Public Sub LoadHeatingLabelFromArtikel()
-        Dim HLTable As Artikel_HeatingLabel.Artikel_HeatingLabelDataTable
-        Using HLAdapPos As New Artikel_HeatingLabelTableAdapters.Artikel_HeatingLabelTableAdapter
+        Dim HLTable As tblArtikel_HeatingLabel.Artikel_HeatingLabelDataTable
+        Using HLAdapPos As New tblArtikel_HeatingLabelTableAdapters.Artikel_HeatingLabelTableAdapter
             HLTable = HLAdapPos.GetDataByHKZ_BestellNr(HKZ, BestellNummer)
         End Using
         If HLTable.Rows.Count > 0 Then

@@ -381,9 +381,9 @@ Partial Public Class clsRegieauftrag
     End Property
 
     Public Function LoadKalkDetails(FuerStatus As Integer) As clsKalkulationDetails
-        ' Costing details are kept as XML in the Wert of the row with Sonstiges "KalkDetails"
+        ' Costing details are kept as XML in the Wert of the row with SonstKey "KalkDetails"
         ' for that status. Only the first match is used.
-        Dim KalkDetail = From KalkulationDetails In Me.TableKleinteil_SonstDaten Where KalkulationDetails.Status = FuerStatus AndAlso KalkulationDetails.Sonstiges = "KalkDetails" Select KalkulationDetails
+        Dim KalkDetail = From KalkulationDetails In Me.TableKleinteil_SonstDaten Where KalkulationDetails.Status = FuerStatus AndAlso KalkulationDetails.SonstKey = "KalkDetails" Select KalkulationDetails
         Dim destSerialisiert As New System.Xml.Serialization.XmlSerializer(GetType(clsKalkulationDetails))
         If KalkDetail.Count > 0 Then
             Try

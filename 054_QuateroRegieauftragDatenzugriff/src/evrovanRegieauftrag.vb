@@ -749,7 +749,7 @@ Public Class evrovanRegieauftrag
         If MakroNr = 0 Then Exit Sub
 
         'Messwerte einlesen
-        BaumID = KD_GetBaumIDFromObjektID(Quatero.Kundendienst.Allgemein.KDObjectTyp.Anlagen, AusstattungsNummer)
+        BaumID = KD_GetBaumIDFromObjektID(Quatero.Kundendienst.Allgemein.KDObjectTyp.Beschreibung, AusstattungsNummer)
 
         If BaumID <> 0 Then
             'Es hat Messwerte

@@ -856,7 +856,6 @@ Partial Public Class tblKleinteilElemente
             Me.columnID.AutoIncrementStep = -1
             Me.columnID.AllowDBNull = false
             Me.columnID.ReadOnly = true
-            Me.columnZeitmarke.AllowDBNull = false
             Me.columnZeitmarke.ReadOnly = true
         End Sub
         
@@ -1517,7 +1516,11 @@ Partial Public Class tblKleinteilElemente
         
         Public Property Zeitmarke() As Byte()
             Get
-                Return CType(Me(Me.tableKleinteilElemente.ZeitmarkeColumn),Byte())
+                Try 
+                    Return CType(Me(Me.tableKleinteilElemente.ZeitmarkeColumn),Byte())
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
             End Get
             Set
                 Me(Me.tableKleinteilElemente.ZeitmarkeColumn) = value
@@ -1900,6 +1903,14 @@ Partial Public Class tblKleinteilElemente
         
         Public Sub SetPara35AnteilNull()
             Me(Me.tableKleinteilElemente.Para35AnteilColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IsZeitmarkeNull() As Boolean
+            Return Me.IsNull(Me.tableKleinteilElemente.ZeitmarkeColumn)
+        End Function
+        
+        Public Sub SetZeitmarkeNull()
+            Me(Me.tableKleinteilElemente.ZeitmarkeColumn) = System.Convert.DBNull
         End Sub
         
         Public Function IsBruttoNull() As Boolean

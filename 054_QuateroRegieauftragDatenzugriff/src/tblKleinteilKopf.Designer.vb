@@ -2704,7 +2704,6 @@ Partial Public Class tblKleinteilKopf
             Me.columnID.AutoIncrementStep = -1
             Me.columnID.AllowDBNull = false
             Me.columnID.ReadOnly = true
-            Me.columnZeitmarke.AllowDBNull = false
             Me.columnZeitmarke.ReadOnly = true
         End Sub
         
@@ -4916,7 +4915,11 @@ Partial Public Class tblKleinteilKopf
         
         Public Property Zeitmarke() As Byte()
             Get
-                Return CType(Me(Me.tableKleinteilKopf.ZeitmarkeColumn),Byte())
+                Try 
+                    Return CType(Me(Me.tableKleinteilKopf.ZeitmarkeColumn),Byte())
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
             End Get
             Set
                 Me(Me.tableKleinteilKopf.ZeitmarkeColumn) = value
@@ -6714,6 +6717,14 @@ Partial Public Class tblKleinteilKopf
         
         Public Sub SetVor_DruckvorlageNull()
             Me(Me.tableKleinteilKopf.Vor_DruckvorlageColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IsZeitmarkeNull() As Boolean
+            Return Me.IsNull(Me.tableKleinteilKopf.ZeitmarkeColumn)
+        End Function
+        
+        Public Sub SetZeitmarkeNull()
+            Me(Me.tableKleinteilKopf.ZeitmarkeColumn) = System.Convert.DBNull
         End Sub
         
         Public Function IsZeitspanneNull() As Boolean

@@ -373,7 +373,17 @@ Public Class Engine
             If identity IsNot Nothing AndAlso cols.Count = 1 AndAlso cols(0).Equals(identity.ColumnIdentifier.Value, StringComparison.OrdinalIgnoreCase) Then Continue For
             defs.Add(If(u.IsPrimaryKey AndAlso identity Is Nothing, "PRIMARY KEY", "UNIQUE") & " (" & String.Join(", ", cols.Select(Function(x) Q(x))) & ")")
         Next
-        Return "CREATE " & If(name.StartsWith("#"), "TEMP ", "") & "TABLE " & Q(name) & " (" & String.Join(", ", defs) & ")"
+        Dim sql = "CREATE " & If(name.StartsWith("#"), "TEMP ", "") & "TABLE " & Q(name) & " (" & String.Join(", ", defs) & ")"
+        ' A rowversion column gets a new value on every insert and update, as SQL Server gives it.
+        For Each v In c.Definition.ColumnDefinitions.Where(Function(x) IsRowversion(x.DataType))
+            sql &= "; CREATE TRIGGER " & Q(name & "_" & v.ColumnIdentifier.Value) & " AFTER UPDATE ON " & Q(name) &
+                   " BEGIN UPDATE " & Q(name) & " SET " & Q(v.ColumnIdentifier.Value) & " = randomblob(8) WHERE rowid = NEW.rowid; END"
+        Next
+        Return sql
+    End Function
+
+    Private Shared Function IsRowversion(t As DataTypeReference) As Boolean
+        Return {"rowversion", "timestamp"}.Contains(TypeText(t).ToLowerInvariant())
     End Function
 
     Private Function ColumnSql(c As ColumnDefinition, identity As Boolean) As String
@@ -388,6 +398,7 @@ Public Class Engine
             If TypeOf k Is UniqueConstraintDefinition Then sb.Append(If(DirectCast(k, UniqueConstraintDefinition).IsPrimaryKey, " PRIMARY KEY", " UNIQUE"))
         Next
         If c.DefaultConstraint IsNot Nothing Then sb.Append(" DEFAULT (" & R(c.DefaultConstraint.Expression) & ")")
+        If IsRowversion(c.DataType) Then sb.Append(" DEFAULT (randomblob(8))")
         Return sb.ToString()
     End Function
 

@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Namespace tblArtikel_HeatingLabelTableAdapters
 
     ''' <summary>
-    ''' Reads the heating-label data of an article (by article Nummer) and saves the rows of tblArtikel_HeatingLabel (by Nummer), on the connection of setting DBConnect.
+    ''' Reads the heating-label data of an article (by article Nummer, or by HKZ and order number) and saves the rows of tblArtikel_HeatingLabel (by Nummer), on the connection of setting DBConnect.
     ''' </summary>
     Public Class Artikel_HeatingLabelTableAdapter
         Inherits System.ComponentModel.Component
@@ -43,6 +43,16 @@ Namespace tblArtikel_HeatingLabelTableAdapters
 
         Public Function GetDataByNummer(ByVal Nummer As Integer) As tblArtikel_HeatingLabel.Artikel_HeatingLabelDataTable
             Return Query(" WHERE Nummer = @Nummer", Nummer)
+        End Function
+
+        Public Function GetDataByHKZ_BestellNr(ByVal HKZ As String, ByVal BestellNr As String) As tblArtikel_HeatingLabel.Artikel_HeatingLabelDataTable
+            Dim table As New tblArtikel_HeatingLabel.Artikel_HeatingLabelDataTable
+            Using cmd As New SqlCommand("SELECT Nummer, HKZ, BestellNr, LieferantID, ProduktNummer, ProdutkTyp FROM Artikel_HeatingLabel WHERE HKZ = @HKZ AND BestellNr = @BestellNr", m_Adapter.SelectCommand.Connection), da As New SqlDataAdapter(cmd)
+                cmd.Parameters.AddWithValue("@HKZ", If(HKZ, ""))
+                cmd.Parameters.AddWithValue("@BestellNr", If(BestellNr, ""))
+                da.Fill(table)
+            End Using
+            Return table
         End Function
 
         Public Function Update(ByVal dataTable As tblArtikel_HeatingLabel.Artikel_HeatingLabelDataTable) As Integer
