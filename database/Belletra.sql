@@ -1206,3 +1206,462 @@ CREATE TABLE [dbo].[Artikel_BestellungLieferantZuordnen] (
     CONSTRAINT [PK_Artikel_BestellungLieferantZuordnen] PRIMARY KEY ([LieferantNr])
 );
 GO
+-- Short letters of 015_BelleTraTextverarbeitungKurzBrie: the letter, its recipients, the text
+-- templates and the users' signatures.
+IF OBJECT_ID(N'KurzBriefBrief') IS NULL
+CREATE TABLE [dbo].[KurzBriefBrief] (
+    [BriefID] INT IDENTITY(1,1) NOT NULL,
+    [Sachbearbeiter] NVARCHAR(100) NULL,
+    [Betreff] NVARCHAR(255) NULL,
+    [RTFText] NVARCHAR(MAX) NULL,
+    [Datum] DATETIME NULL,
+    [RegieVorgang] NVARCHAR(50) NULL,
+    [ProjektVorgang] NVARCHAR(50) NULL,
+    [BestellVorgang] NVARCHAR(50) NULL,
+    [RTF] NVARCHAR(MAX) NULL,
+    [gedrucktam] DATETIME NULL,
+    [UnserZeichen] NVARCHAR(50) NULL,
+    [UnsereNachricht] DATETIME NULL,
+    CONSTRAINT [PK_KurzBriefBrief] PRIMARY KEY ([BriefID])
+);
+GO
+IF OBJECT_ID(N'KurzBriefUser') IS NULL
+CREATE TABLE [dbo].[KurzBriefUser] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [KundenNr] INT NULL,
+    [BriefId] INT NULL,
+    [Anrede] NVARCHAR(50) NULL,
+    [Name1] NVARCHAR(100) NULL,
+    [Name2] NVARCHAR(100) NULL,
+    [Name3] NVARCHAR(100) NULL,
+    [zuHänden] NVARCHAR(100) NULL,
+    [Straße] NVARCHAR(100) NULL,
+    [PLZ] NVARCHAR(20) NULL,
+    [Ort] NVARCHAR(100) NULL,
+    [Land] NVARCHAR(50) NULL,
+    [IhrZeichen] NVARCHAR(50) NULL,
+    [IhreNachricht] DATETIME NULL,
+    [Fax] NVARCHAR(50) NULL,
+    [Tel] NVARCHAR(50) NULL,
+    [eMail] NVARCHAR(100) NULL,
+    [KundenGr] INT NULL,
+    CONSTRAINT [PK_KurzBriefUser] PRIMARY KEY ([ID])
+);
+GO
+IF OBJECT_ID(N'KurzBriefVorlageTexte') IS NULL
+CREATE TABLE [dbo].[KurzBriefVorlageTexte] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [Bezeichnung] NVARCHAR(100) NULL,
+    [Vorlagetexte] NVARCHAR(MAX) NULL,
+    [Betreff] NVARCHAR(255) NULL,
+    [Sort] INT NULL,
+    CONSTRAINT [PK_KurzBriefVorlageTexte] PRIMARY KEY ([ID])
+);
+GO
+IF OBJECT_ID(N'KurzBriefSignaturen') IS NULL
+CREATE TABLE [dbo].[KurzBriefSignaturen] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [Bezeichnung] NVARCHAR(100) NULL,
+    [Signaturtext] NVARCHAR(MAX) NULL,
+    [UserID] INT NULL,
+    CONSTRAINT [PK_KurzBriefSignaturen] PRIMARY KEY ([ID])
+);
+GO
+
+-- Print setup of the cash-desk and book-trade prints (030_lorreZo): the form types and their templates
+-- (typed DataSets of 057_QuateroBasisDataSets), the help texts of their variables, and the TSE columns a receipt prints.
+IF OBJECT_ID(N'dbo.Druck_Formulartypen') IS NULL
+CREATE TABLE [dbo].[Druck_Formulartypen] (
+    [FormTypID] INT NOT NULL,
+    [Bezeichnung] VARCHAR(MAX) NULL,
+    [Beschreibung] TEXT NULL,
+    [MailButtonAnzeigen] BIT NOT NULL,
+    [Flags] INT NOT NULL,
+    CONSTRAINT [PK_Druck_Formulartypen] PRIMARY KEY ([FormTypID])
+);
+GO
+IF OBJECT_ID('Auftrag_Formular_Neu') IS NULL
+CREATE TABLE Auftrag_Formular_Neu (
+    [FormNummer] int NOT NULL, [FormStatus] int NOT NULL, [Formatdatei] varchar(max) NULL,
+    [PDFArchivDatei] varchar(max) NULL, [Absender] varchar(max) NULL, [Kopftext] text NULL,
+    [ProjektText] varchar(max) NULL, [BauherrText] varchar(max) NULL,
+    [GewerkText] varchar(max) NULL, [AngebotNrText] varchar(max) NULL,
+    [ProjektNrText] varchar(max) NULL, [KundenNrText] varchar(max) NULL,
+    [SachbearbeiterText] varchar(max) NULL, [DatumText] varchar(max) NULL,
+    [ÜberschriftText] varchar(max) NULL, [BetreffText] text NULL, [Anschrift] varchar(max) NULL,
+    [BetreffTexte] varchar(max) NULL, [NettoBetragText] varchar(max) NULL,
+    [MwStText] varchar(max) NULL, [EndBetragText] varchar(max) NULL, [Übertrag] varchar(max) NULL,
+    [FussZeile1] varchar(max) NULL, [FussZeile2] varchar(max) NULL, [FussZeile3] varchar(max) NULL,
+    [KopfZeile1] varchar(max) NULL, [KopfZeile2] varchar(max) NULL, [KopfZeile3] varchar(max) NULL,
+    [AnzahlKopien] smallint NULL, [AllgemeinSchlussText] text NULL, [BerichtArt] smallint NULL,
+    [MEFont_Name] varchar(max) NULL, [MEFont_Size] smallint NULL, [MEFont_Bold] bit NULL,
+    [MEFont_Italic] bit NULL, [MEFont_Underline] bit NULL, [MEFont_Strikethrough] bit NULL,
+    [MEFont_Color] int NULL, [MengenEinheitFormat] varchar(max) NULL,
+    [FussZeile4] varchar(max) NULL, [FussZeile5] varchar(max) NULL, [FussZeile6] varchar(max) NULL,
+    [FussZeile7] varchar(max) NULL, [FussZeile8] varchar(max) NULL, [FussZeile9] varchar(max) NULL,
+    [FussZeile10] varchar(max) NULL, [KopfGrafik] varchar(max) NULL, [FussGrafik] varchar(max) NULL,
+    [DeckblattDatei] varchar(max) NULL, [VorlagenBez] nvarchar(max) NULL,
+    [PDFWeiterverarbeitung] smallint NULL, [PDFDateinameMailVersand] nvarchar(max) NULL,
+    [PDFMailBetreff] nvarchar(max) NULL, [PDFMailText] ntext NULL,
+    PRIMARY KEY ([FormNummer], [FormStatus]))
+GO
+IF OBJECT_ID(N'dbo.Druck_Formulartypen_VarFields_Hilfe') IS NULL
+CREATE TABLE [dbo].[Druck_Formulartypen_VarFields_Hilfe] (
+    [FormTypID] INT NOT NULL,
+    [FeldName] NVARCHAR(255) NOT NULL,
+    [Beschreibung] NVARCHAR(MAX) NULL,
+    CONSTRAINT [PK_Druck_Formulartypen_VarFields_Hilfe] PRIMARY KEY ([FormTypID], [FeldName])
+);
+GO
+ALTER TABLE [dbo].[Kasse_TSE_Daten] ADD [Signatur_Algorithmus] NVARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[Kasse_TSE_Daten] ADD [Signatur_PublicKey] NVARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[Kasse_TSE_Daten] ADD [Zeitformat] NVARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[Kasse_TSE_Daten] ADD [Zertifikat_Seriennummer] NVARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[Kasse_TSE_Daten] ADD [Client_Seriennummer] NVARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[Kasse_TSE_Daten] ADD [QrCodeData] NVARCHAR(MAX) NULL;
+GO
+
+-- Article tables of BelleTra.Artikel.Allgemein (091) and the DataSets it reads (Belletra.Basis.tblArtikel_EAN in 056,
+-- tblArtikel_KundenReservierung_Details_AboLink and tblArtikel_VerpackEinh_Artikel in 025, tblArtikel_Inventurbestand in 091).
+-- Artikel_EAN: further EANs of an article, each a packaging unit of VE pieces with its own price.
+IF OBJECT_ID(N'Artikel_EAN') IS NULL
+CREATE TABLE [dbo].[Artikel_EAN] (
+    [Artikelident] INT NOT NULL,
+    [EAN] VARCHAR(20) NOT NULL,
+    [VE] FLOAT NULL,
+    [VE_VK] FLOAT NULL,
+    [VE_Bezeichnung] VARCHAR(MAX) NULL,
+    CONSTRAINT [PK_Artikel_EAN] PRIMARY KEY ([Artikelident], [EAN])
+);
+GO
+-- Artikel_VerpackEinh_Artikel: an article sold as a packaging unit of VerpackEinh pieces of a base article, per supplier.
+IF OBJECT_ID(N'Artikel_VerpackEinh_Artikel') IS NULL
+CREATE TABLE [dbo].[Artikel_VerpackEinh_Artikel] (
+    [Artikelident_Basis] INT NOT NULL,
+    [Artikelident_Verpack] INT NOT NULL,
+    [LieferantNr] INT NOT NULL,
+    [VerpackEinh] FLOAT NULL,
+    CONSTRAINT [PK_Artikel_VerpackEinh_Artikel] PRIMARY KEY ([Artikelident_Basis], [Artikelident_Verpack], [LieferantNr])
+);
+GO
+-- Artikel_KundenReservierung_Details_AboLink: the subscription position a reservation position was made for.
+IF OBJECT_ID(N'Artikel_KundenReservierung_Details_AboLink') IS NULL
+CREATE TABLE [dbo].[Artikel_KundenReservierung_Details_AboLink] (
+    [ResVorgangNr] VARCHAR(8) NOT NULL,
+    [ResLfdNr] INT NOT NULL,
+    [AboVorgangNr] INT NULL,
+    [AboVorgangLfdNr] INT NULL,
+    CONSTRAINT [PK_Artikel_KundenReservierung_Details_AboLink] PRIMARY KEY ([ResVorgangNr], [ResLfdNr])
+);
+GO
+-- Artikel_InventurBestand: quantities counted for an article during an inventory.
+IF OBJECT_ID(N'Artikel_InventurBestand') IS NULL
+CREATE TABLE [dbo].[Artikel_InventurBestand] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [ArtikelIdent] INT NULL,
+    [Schlüsselwert] VARCHAR(MAX) NULL,
+    [Menge] FLOAT NULL,
+    [Status] INT NULL,
+    [ErfasstDatum] DATETIME NULL,
+    [Matchcode] VARCHAR(MAX) NULL,
+    [EK] FLOAT NULL,
+    [VK] FLOAT NULL,
+    [Ort] INT NULL,
+    [ProgID] VARCHAR(MAX) NULL,
+    [Dateiname] VARCHAR(MAX) NULL,
+    [MengenVeränderung] FLOAT NULL,
+    [InventurID] INT NULL,
+    CONSTRAINT [PK_Artikel_InventurBestand] PRIMARY KEY ([ID])
+);
+GO
+-- NeueArtikelNummer (clsArtikel.NeueArtikelnummer in 025, ArtikelConnect.ArtikelFreieNummerSuchen in 091): the next free
+-- article number, "A" and seven digits, one above the highest such number in Artikel.
+CREATE PROCEDURE NeueArtikelNummer @Result NVARCHAR(10) OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT @Result = 'A' + RIGHT('0000000' + CAST(ISNULL(MAX(TRY_CAST(SUBSTRING(Artikelnummer, 2, 7) AS INT)), 0) + 1 AS VARCHAR(7)), 7)
+    FROM Artikel WHERE LEN(Artikelnummer) = 8 AND Artikelnummer LIKE 'A%'
+END
+GO
+-- 020_BelleTraAdressen: the customer-number pool of an Alpha chain bookshop (Nummernkreise.AnzahlVerfügbareAlphaKundenNr).
+IF OBJECT_ID(N'AdrNummernPool') IS NULL
+CREATE TABLE [dbo].[AdrNummernPool] (
+    [Nummer] INT NOT NULL,
+    CONSTRAINT [PK_AdrNummernPool] PRIMARY KEY ([Nummer])
+);
+GO
+-- 020_BelleTraAdressen: the sections of an address shown in the address tree and its detail panels
+-- (phone numbers, notes, selection fields, interests, links, e-mail addresses, sub-addresses), the
+-- salutation lists, and the columns of Adressen the address screens read beside the base data.
+IF OBJECT_ID(N'Telefon') IS NULL
+CREATE TABLE [dbo].[Telefon] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [AdrGruppe] TINYINT NOT NULL,
+    [AdrNummer] INT NOT NULL,
+    [ZeilenNr] SMALLINT NOT NULL DEFAULT (0),
+    [Typ] TINYINT NULL,
+    [Bezeichnung] VARCHAR(MAX) NULL,
+    [Telefon] VARCHAR(MAX) NULL,
+    CONSTRAINT [PK_Telefon] PRIMARY KEY ([ID])
+);
+GO
+IF OBJECT_ID(N'AdressenLogbuch') IS NULL
+CREATE TABLE [dbo].[AdressenLogbuch] (
+    [LogID] INT IDENTITY(1,1) NOT NULL,
+    [AdrGruppe] TINYINT NOT NULL,
+    [AdrNummer] INT NOT NULL,
+    [Datum] DATETIME NULL,
+    [Bearbeiter] NVARCHAR(50) NULL,
+    [Erfasser] NVARCHAR(50) NULL,
+    [Bemerkung] NVARCHAR(MAX) NULL,
+    [Wiedervorlage] BIT NULL,
+    [WiedervorlageDatum] DATETIME NULL,
+    CONSTRAINT [PK_AdressenLogbuch] PRIMARY KEY ([LogID])
+);
+GO
+IF OBJECT_ID(N'AdressenUserdef') IS NULL
+CREATE TABLE [dbo].[AdressenUserdef] (
+    [AdrGruppe] TINYINT NOT NULL,
+    [AdrNummer] INT NOT NULL,
+    [Userdef1] VARCHAR(MAX) NULL, [Userdef2] VARCHAR(MAX) NULL, [Userdef3] VARCHAR(MAX) NULL, [Userdef4] VARCHAR(MAX) NULL,
+    [Userdef5] VARCHAR(MAX) NULL, [Userdef6] VARCHAR(MAX) NULL, [Userdef7] VARCHAR(MAX) NULL, [Userdef8] VARCHAR(MAX) NULL,
+    [Userdef9] VARCHAR(MAX) NULL, [Userdef10] VARCHAR(MAX) NULL, [Userdef11] VARCHAR(MAX) NULL, [Userdef12] VARCHAR(MAX) NULL,
+    CONSTRAINT [PK_AdressenUserdef] PRIMARY KEY ([AdrGruppe], [AdrNummer])
+);
+GO
+IF OBJECT_ID(N'AdressenInteressenBezeichnungen') IS NULL
+CREATE TABLE [dbo].[AdressenInteressenBezeichnungen] (
+    [AdrInterBezID] INT IDENTITY(1,1) NOT NULL,
+    [AdrGruppe] TINYINT NOT NULL,
+    [InteressenID] NVARCHAR(10) NOT NULL,
+    [Bezeichnung] NVARCHAR(50) NULL,
+    CONSTRAINT [PK_AdressenInteressenBezeichnungen] PRIMARY KEY ([AdrInterBezID])
+);
+GO
+IF OBJECT_ID(N'AdressenInteressen Neu') IS NULL
+CREATE TABLE [dbo].[AdressenInteressen Neu] (
+    [AdrGruppe] TINYINT NOT NULL,
+    [AdrNr] INT NOT NULL,
+    [InteressenID] NVARCHAR(10) NOT NULL,
+    [AdrInterBezID] INT NOT NULL,
+    CONSTRAINT [PK_AdressenInteressen Neu] PRIMARY KEY ([AdrGruppe], [AdrNr], [AdrInterBezID])
+);
+GO
+IF OBJECT_ID(N'AdressenHyperlinks') IS NULL
+CREATE TABLE [dbo].[AdressenHyperlinks] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [AdrGruppe] TINYINT NOT NULL,
+    [AdrNummer] INT NOT NULL,
+    [Hyperlink] NVARCHAR(500) NULL,
+    [Bezeichnung] NVARCHAR(100) NULL,
+    CONSTRAINT [PK_AdressenHyperlinks] PRIMARY KEY ([ID])
+);
+GO
+IF OBJECT_ID(N'Adressen_Email') IS NULL
+CREATE TABLE [dbo].[Adressen_Email] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [AdrGruppe] TINYINT NOT NULL,
+    [AdrNummer] INT NOT NULL,
+    [EmailTyp] TINYINT NOT NULL DEFAULT (0),
+    [Email] NVARCHAR(255) NULL,
+    CONSTRAINT [PK_Adressen_Email] PRIMARY KEY ([ID])
+);
+GO
+IF OBJECT_ID(N'Adressen_UnterAdressen') IS NULL
+CREATE TABLE [dbo].[Adressen_UnterAdressen] (
+    [HauptGruppe] TINYINT NOT NULL,
+    [HauptNummer] INT NOT NULL,
+    [UnterGruppe] TINYINT NOT NULL,
+    [UnterNummer] INT NOT NULL,
+    CONSTRAINT [PK_Adressen_UnterAdressen] PRIMARY KEY ([HauptGruppe], [HauptNummer], [UnterGruppe], [UnterNummer])
+);
+GO
+IF OBJECT_ID(N'Anreden') IS NULL
+CREATE TABLE [dbo].[Anreden] (
+    [AnredeID] INT IDENTITY(1,1) NOT NULL,
+    [Anrede] NVARCHAR(30) NULL,
+    CONSTRAINT [PK_Anreden] PRIMARY KEY ([AnredeID])
+);
+GO
+IF OBJECT_ID(N'Brief Anreden') IS NULL
+CREATE TABLE [dbo].[Brief Anreden] (
+    [AnredeID] INT IDENTITY(1,1) NOT NULL,
+    [Anrede] NVARCHAR(80) NULL,
+    CONSTRAINT [PK_Brief Anreden] PRIMARY KEY ([AnredeID])
+);
+GO
+ALTER TABLE [dbo].[Adressen] ADD [Meldung] NVARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[Adressen] ADD [ExterneBemerkung] NVARCHAR(MAX) NULL;
+GO
+-- Register (Kasse) tables of 018_QuateroKasseDaten (typed DataSets beside their TableAdapters), the receipt-number lock
+-- (Quatero.Basis.Nummernkreise.LockKasse) and the customer-card points (Belletra.Basis.KundenKartenPunkte).
+IF OBJECT_ID(N'dbo.Kasse_Anzahlungen') IS NULL
+CREATE TABLE [dbo].[Kasse_Anzahlungen] (
+    [KassenNr] INT NULL,
+    [Reservierungsnummer] NVARCHAR(MAX) NULL,
+    [BelegNr] INT NULL,
+    [Bemerkung] NVARCHAR(MAX) NULL,
+    [AdrGruppe] TINYINT NULL,
+    [AdrNummer] INT NULL,
+    [AnlageZeit] DATETIME NULL,
+    [Betrag] FLOAT NULL,
+    [Erledigt] BIT NULL,
+    [LetzterAbgleich] DATETIME NULL,
+    [MWST] SMALLINT NULL,
+    [MWST_Satz] FLOAT NULL
+);
+GO
+IF OBJECT_ID(N'dbo.Kasse_ArtikelFuerAbschluss') IS NULL
+CREATE TABLE [dbo].[Kasse_ArtikelFuerAbschluss] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [ArtikelID] INT NULL,
+    [Stück] FLOAT NULL,
+    [Umsatz] FLOAT NULL,
+    [Typ] TINYINT NULL,
+    [AbschlussNummer] INT NULL,
+    [KontoNummer] NVARCHAR(MAX) NULL,
+    [Gutschein] BIT NULL,
+    CONSTRAINT [PK_Kasse_ArtikelFuerAbschluss] PRIMARY KEY ([ID])
+);
+GO
+IF OBJECT_ID(N'dbo.Kasse_Bestellungen') IS NULL
+CREATE TABLE [dbo].[Kasse_Bestellungen] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [HKZ] NVARCHAR(MAX) NULL,
+    [BestellNr] NVARCHAR(MAX) NULL,
+    [ArtikelIdent] INT NULL,
+    [Menge] FLOAT NULL,
+    [KassenNr] INT NULL,
+    CONSTRAINT [PK_Kasse_Bestellungen] PRIMARY KEY ([ID])
+);
+GO
+IF OBJECT_ID(N'dbo.Kasse_StartTasten') IS NULL
+CREATE TABLE [dbo].[Kasse_StartTasten] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [Taste] NVARCHAR(MAX) NULL,
+    [AdrNummer] INT NULL,
+    [Initialien] NVARCHAR(MAX) NULL,
+    CONSTRAINT [PK_Kasse_StartTasten] PRIMARY KEY ([ID])
+);
+GO
+IF OBJECT_ID(N'dbo.Kasse_AbschlussBemerkung') IS NULL
+CREATE TABLE [dbo].[Kasse_AbschlussBemerkung] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [Text] NVARCHAR(MAX) NULL,
+    CONSTRAINT [PK_Kasse_AbschlussBemerkung] PRIMARY KEY ([ID])
+);
+GO
+IF OBJECT_ID(N'dbo.Artikel_Kasse_SchnellZugriff') IS NULL
+CREATE TABLE [dbo].[Artikel_Kasse_SchnellZugriff] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [KassenNr] INT NULL,
+    [ArtikelIdent] INT NULL,
+    [HKZ] NVARCHAR(MAX) NULL,
+    [BestellNr] NVARCHAR(MAX) NULL,
+    [Sortierung] INT NULL,
+    CONSTRAINT [PK_Artikel_Kasse_SchnellZugriff] PRIMARY KEY ([ID])
+);
+GO
+IF OBJECT_ID(N'dbo.Kasse_Gutschriften') IS NULL
+CREATE TABLE [dbo].[Kasse_Gutschriften] (
+    [KassenNr] INT NOT NULL,
+    [GutschriftNr] INT NULL,
+    [BelegNr] INT NULL,
+    [Bemerkung] NVARCHAR(MAX) NULL,
+    [AdrGruppe] TINYINT NULL,
+    [AdrNummer] INT NULL,
+    [AnlageZeit] DATETIME NULL,
+    [Betrag] FLOAT NULL,
+    [Erledigt] BIT NULL,
+    [LetzterAbgleich] DATETIME NULL,
+    [Eingelöst_Am] DATETIME NULL,
+    [Mwst] SMALLINT NULL,
+    [Filiale] INT NULL,
+    [FilialKundenNr] INT NULL,
+    [AdrSuchName] NVARCHAR(MAX) NULL,
+    [AdrStrasse] NVARCHAR(MAX) NULL,
+    [AdrPLZ] NVARCHAR(MAX) NULL,
+    [AdrOrt] NVARCHAR(MAX) NULL,
+    [AusstellungsBetrag] FLOAT NULL,
+    [Storniert] BIT NULL,
+    [ProgID] NVARCHAR(MAX) NULL
+);
+GO
+IF OBJECT_ID(N'dbo.Kasse_NummernkreisSperre') IS NULL
+CREATE TABLE [dbo].[Kasse_NummernkreisSperre] (
+    [KassenNr] INT NOT NULL,
+    [GesperrtSeit] DATETIME NULL,
+    CONSTRAINT [PK_Kasse_NummernkreisSperre] PRIMARY KEY ([KassenNr])
+);
+GO
+IF OBJECT_ID(N'dbo.Kundenkarten_Punkte') IS NULL
+CREATE TABLE [dbo].[Kundenkarten_Punkte] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [KundenKartenNr] NVARCHAR(50) NULL,
+    [Punkte] FLOAT NULL,
+    [BetragVoll] FLOAT NULL,
+    [BetragHalb] FLOAT NULL,
+    [Bemerkung] NVARCHAR(MAX) NULL,
+    [Datum] DATETIME NULL,
+    CONSTRAINT [PK_Kundenkarten_Punkte] PRIMARY KEY ([ID])
+);
+GO
+-- Columns of Artikel that BelleTra.Artikel.Allgemein.ArtikelBase reads (Nachlesen) and writes (Speichern).
+ALTER TABLE [dbo].[Artikel] ADD [HauptlesemotivCode] VARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[Artikel] ADD [NebenlesemotivCode] VARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[Artikel] ADD [Dispo_Bemerkung] VARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[Artikel] ADD [OnlineShopArtikelNummer] VARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[Artikel] ADD [VE_Handling_Aktiv] BIT NULL;
+ALTER TABLE [dbo].[Artikel] ADD [VeAufHauptArtikelBuchen] BIT NULL;
+ALTER TABLE [dbo].[Artikel] ADD [MengenEinheit] VARCHAR(MAX) NULL;
+ALTER TABLE [dbo].[Artikel] ADD [KeinEtikett] BIT NULL;
+GO
+-- Kasse_AbschlussSummen (AbschlussDaten.Get_AbschlussDaten in 018_QuateroKasseDaten): one total over the
+-- registers' receipts of the period (not parked, not cancelled; one cashier when given) by @IN_Art
+-- (AbschlussDaten.DatenArt_Abschluss): 1 customers (receipts), 7/8/9 sales at the full/reduced/no VAT rate,
+-- 32/42 all sales (optionally of one payment type), and per payment type (KassenZahlungen.ZahlungsArt:
+-- 0 cash, 1 direct debit, 2 credit card, 3 EC, 4 Maestro, 6 book cheque) the amount (25-29, 40) or the
+-- number of payments (2-5, 39). Other kinds give 0.
+CREATE PROCEDURE Kasse_AbschlussSummen @IN_KassenNr INT, @IN_Art INT, @IN_VonDatum DATETIME, @IN_BisDatum DATETIME, @IN_Kassierer INT = 0,
+    @IN_BisKassenNr INT, @IN_SummenBerechnen BIT = 1, @IN_Von_KostenStelle NVARCHAR(50) = NULL, @IN_Bis_KostenStelle NVARCHAR(50) = NULL,
+    @IN_Von_FiBuKonto NVARCHAR(50) = NULL, @IN_ZahlungsArt INT = -1
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Zahlart INT
+    SET @Zahlart = CASE WHEN @IN_Art = 25 THEN 0 WHEN @IN_Art IN (3, 27) THEN 1 WHEN @IN_Art IN (4, 28) THEN 2
+        WHEN @IN_Art IN (2, 26) THEN 3 WHEN @IN_Art IN (39, 40) THEN 4 WHEN @IN_Art IN (5, 29) THEN 6 ELSE -2 END
+    IF @IN_Art = 1
+        SELECT COUNT(*) FROM KassenBelege b
+        WHERE b.KassenNr >= @IN_KassenNr AND b.KassenNr <= @IN_BisKassenNr AND b.Datum >= @IN_VonDatum AND b.Datum <= @IN_BisDatum
+          AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0 AND (ISNULL(@IN_Kassierer, 0) = 0 OR b.KassiererNummer = @IN_Kassierer)
+    ELSE IF @IN_Art IN (7, 8, 9, 32)
+        SELECT ISNULL(SUM(v.Gesamt), 0) FROM KassenVorgänge v JOIN KassenBelege b ON b.KassenNr = v.KassenNr AND b.BelegNr = v.BelegNr
+        WHERE b.KassenNr >= @IN_KassenNr AND b.KassenNr <= @IN_BisKassenNr AND b.Datum >= @IN_VonDatum AND b.Datum <= @IN_BisDatum
+          AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0 AND (ISNULL(@IN_Kassierer, 0) = 0 OR b.KassiererNummer = @IN_Kassierer)
+          AND v.VorgangsArt = '1' AND (@IN_ZahlungsArt = -1 OR b.ZahlungsArt = @IN_ZahlungsArt)
+          AND (@IN_Art = 32 OR v.MWSt = CASE @IN_Art WHEN 7 THEN '1' WHEN 8 THEN '2' ELSE '0' END)
+    ELSE IF @Zahlart >= 0 AND @IN_Art IN (2, 3, 4, 5, 39)
+        SELECT COUNT(*) FROM Kassenzahlungen z JOIN KassenBelege b ON b.KassenNr = z.KassenNr AND b.BelegNr = z.BelegNr
+        WHERE b.KassenNr >= @IN_KassenNr AND b.KassenNr <= @IN_BisKassenNr AND b.Datum >= @IN_VonDatum AND b.Datum <= @IN_BisDatum
+          AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0 AND (ISNULL(@IN_Kassierer, 0) = 0 OR b.KassiererNummer = @IN_Kassierer)
+          AND z.ZahlungsArt = @Zahlart
+    ELSE IF @Zahlart >= 0
+        SELECT ISNULL(SUM(z.ZahlungsBetrag), 0) FROM Kassenzahlungen z JOIN KassenBelege b ON b.KassenNr = z.KassenNr AND b.BelegNr = z.BelegNr
+        WHERE b.KassenNr >= @IN_KassenNr AND b.KassenNr <= @IN_BisKassenNr AND b.Datum >= @IN_VonDatum AND b.Datum <= @IN_BisDatum
+          AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0 AND (ISNULL(@IN_Kassierer, 0) = 0 OR b.KassiererNummer = @IN_Kassierer)
+          AND z.ZahlungsArt = @Zahlart
+    ELSE
+        SELECT 0
+END
+GO
+-- Kasse_BelegSumme (KassenVorgängeTableAdapter.GET_Kasse_BelegSumme, clsDaten_Vorgänge.Get_BelegSumme in 018): the
+-- total of a receipt's lines.
+CREATE PROCEDURE Kasse_BelegSumme @IN_KassenNr INT, @IN_BelegNr INT
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT ISNULL(SUM(Gesamt), 0) FROM KassenVorgänge WHERE KassenNr = @IN_KassenNr AND BelegNr = @IN_BelegNr
+END
+GO

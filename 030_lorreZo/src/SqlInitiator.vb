@@ -1,4 +1,4 @@
-Imports Belletra.Basis.Datenbank
+Imports Quatero.Basis.Datenbank
 Public Class SqlInitiator
 
     ''' <summary>

@@ -1,5 +1,5 @@
-Imports Belletra.Basis.Datenbank
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Datentypen
 
 Public Class VorlagenTools
     Public Enum VorlagenTyp

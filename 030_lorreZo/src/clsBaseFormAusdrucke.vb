@@ -11,7 +11,7 @@ Public Class clsBaseFormAusdrucke
         Return (RegistrierteDruckvorlagen.GetDruckvorlage(FormNummer, 1) IsNot Nothing)
     End Function
 
-    Property ProgVars As Belletra.Basis.GlobaleVariablen
+    Property ProgVars As Quatero.Basis.ProgPfad
     Property PDFExport_ZielPfad As System.IO.FileInfo
 
     Private objAktDruckvorlage As clsDruckvorlage
@@ -572,7 +572,7 @@ Public Class clsBaseFormAusdrucke
         Set(ByVal value As String)
             If ProgVars Is Nothing Then
                 Belletra.Basis.ObjectHandler.Ressources.SQLConnection.ConnectionString = value
-                ProgVars = Belletra.Basis.Variables.GlobalVar
+                ProgVars = Quatero.Basis.App.ProgPfad
             End If
             strConnectString = value
             My.Settings.Item("DBConnect") = value
@@ -595,7 +595,7 @@ Public Class clsBaseFormAusdrucke
         Set(ByVal value As String)
             strODBCConnect = value
 
-            ConnectString = Belletra.Basis.Datenbank.ODBCConnect.GetSQLADOString(strODBCConnect)
+            ConnectString = Quatero.Basis.Datenbank.SqlHilf.GetSQLADOString(strODBCConnect)
         End Set
     End Property
 #Region "ListLabel-EventHandler"
@@ -668,7 +668,7 @@ Public Class clsBaseFormAusdrucke
 
     Private Function GetMitarbeitername(ByVal AdrNummer As Double) As Object
         Try
-            Return Belletra.Basis.Datentypen.UtilString.NZ(Belletra.Basis.Datenbank.SQLConnect.DLookUp("Suchname", "Adressen", "Gruppe=4 and Nummer=" & CInt(AdrNummer)), CInt(AdrNummer).ToString)
+            Return Quatero.Basis.Datentypen.UtilString.NZ(Quatero.Basis.Datenbank.SQLConnect.DLookUp("Suchname", "Adressen", "Gruppe=4 and Nummer=" & CInt(AdrNummer)), CInt(AdrNummer).ToString)
         Catch ex As Exception
             Return CInt(AdrNummer).ToString
         End Try

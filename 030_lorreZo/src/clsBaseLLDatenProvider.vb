@@ -4,7 +4,7 @@ Imports combit.ListLabel25
 Imports combit.ListLabel25.DesignerExtensions
 Imports lorreZo.Interfaces
 Imports Quatero.Basis.Datenbank.SqlConnect
-Imports Belletra.Basis.Datentypen.UtilString
+Imports Quatero.Basis.Datentypen.UtilString
 Imports Quatero.Basis.Forms
 Imports System.Data.SqlClient
 Imports lorreZo.Interfaces.Datentypen

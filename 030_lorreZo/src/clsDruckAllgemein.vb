@@ -5,7 +5,7 @@ Imports Quatero.Basis.Datentypen
 Imports Quatero.Basis.Datenbank.Datenzugriff
 Imports Quatero.Basis.Datenbank
 Imports Belletra.Basis.Variables
-Imports Belletra.Basis.Datentypen.UtilString
+Imports Quatero.Basis.Datentypen.UtilString
 
 Public Class clsDruckAllgemein
     Inherits clsLLDruckDatenEmpfänger

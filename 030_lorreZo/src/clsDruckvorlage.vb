@@ -1,7 +1,7 @@
 Imports combit.ListLabel25
 Imports lorreZo.Interfaces
-Imports LiBraS.Artikel.Datenzugriff.tblDruckFormulartypenTableAdapters
-Imports LiBraS.Artikel.Datenzugriff
+Imports Quatero.Basis.DataSets.tblDruck_FormulartypenTableAdapters
+Imports Quatero.Basis.DataSets
 
 ''' <summary>
 ''' Oberklasse für die spezifischen Klassen der Druckvorlagen
@@ -40,6 +40,23 @@ Public MustInherit Class clsDruckvorlage
     Public Property PDFArchivDatei() As String
     Public Property Art() As LlProject
     Public Property ConnectString() As String
+
+    ''' <summary>The List &amp; Label job and the program paths of the engine that prints this template.</summary>
+    Protected ReadOnly Property objLL As ListLabel
+        Get
+            Return ParentFormAusdrucke.objLL
+        End Get
+    End Property
+
+    Protected ReadOnly Property ProgVars As Quatero.Basis.ProgPfad
+        Get
+            Return ParentFormAusdrucke.ProgVars
+        End Get
+    End Property
+
+    Protected Sub InsertFirmenDatenAsVariables(ByVal Firma As Belletra.Basis.Firmierung)
+        ParentFormAusdrucke.InsertFirmenDatenAsVariables(Firma)
+    End Sub
 
     ''' <summary>
     ''' Each derived template must supply the data for printing and for the designer.
@@ -136,7 +153,7 @@ Public MustInherit Class clsDruckvorlage
         Dim tblAuftrag_Formular_Neu As tblAuftrag_Formular_Neu.Auftrag_Formular_NeuDataTable
         Dim tblAuftrag_Formular_NeuVorgabe As tblAuftrag_Formular_Neu.Auftrag_Formular_NeuDataTable
         Dim TableAdapterDruckFormulartyp As New Druck_FormulartypenTableAdapter
-        Dim tblDruck_Formulartyp As LiBraS.Artikel.Datenzugriff.tblDruckFormulartypen.Druck_FormulartypenDataTable
+        Dim tblDruck_Formulartyp As tblDruck_Formulartypen.Druck_FormulartypenDataTable
 
         Dim cn As New System.Data.SqlClient.SqlConnection(ConnectString)
         cn.Open()
@@ -151,7 +168,7 @@ Public MustInherit Class clsDruckvorlage
         ' The form type row is added only when none exists, so repeated calls do not insert
         ' duplicates.
         If tblDruck_Formulartyp.Rows.Count = 0 Then
-            tblDruck_Formulartyp.AddDruck_FormulartypenRow(FormNummer, BezeichnungImBaum, "")
+            tblDruck_Formulartyp.AddDruck_FormulartypenRow(FormNummer, BezeichnungImBaum, "", False, 0)
             TableAdapterDruckFormulartyp.Update(tblDruck_Formulartyp)
         End If
         ' An existing layout row is never overwritten; only a missing one is inserted.
@@ -160,9 +177,9 @@ Public MustInherit Class clsDruckvorlage
 
                 ' If the default row is missing, Rows(0) throws, and the catch below writes the
                 ' fixed sender text instead.
-                tblAuftrag_Formular_Neu.AddAuftrag_Formular_NeuRow(1, FormNummer, Formatdatei, "", "", CType(tblAuftrag_Formular_NeuVorgabe.Rows(0), tblAuftrag_Formular_Neu.Auftrag_Formular_NeuRow).Absender.ToString, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", 1, "", 2, "", 0, False, False, False, False, 0, "", "1.Vorlage", False)
+                tblAuftrag_Formular_Neu.AddAuftrag_Formular_NeuRow(1, FormNummer, Formatdatei, "", CType(tblAuftrag_Formular_NeuVorgabe.Rows(0), tblAuftrag_Formular_Neu.Auftrag_Formular_NeuRow).Absender.ToString, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", 1, "", 2, "", 0, False, False, False, False, 0, "", "", "", "", "", "", "", "", "", "", "", "1.Vorlage", 0, "", "", "")
             Catch exc As Exception
-                tblAuftrag_Formular_Neu.AddAuftrag_Formular_NeuRow(1, FormNummer, Formatdatei, "", "", "Absender-Sichtfenster-Text", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", 1, "", 2, "", 0, False, False, False, False, 0, "", "1.Vorlage", False)
+                tblAuftrag_Formular_Neu.AddAuftrag_Formular_NeuRow(1, FormNummer, Formatdatei, "", "Absender-Sichtfenster-Text", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", 1, "", 2, "", 0, False, False, False, False, 0, "", "", "", "", "", "", "", "", "", "", "", "1.Vorlage", 0, "", "", "")
             End Try
             TableAdapterDruckformular.Update(tblAuftrag_Formular_Neu)
         End If

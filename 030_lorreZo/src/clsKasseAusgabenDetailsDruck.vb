@@ -1,6 +1,6 @@
 Option Compare Text
 
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 
 ''' <summary>
 ''' Print template for the expense-account detail report. For each expense text that has an
@@ -127,7 +127,7 @@ Public Class clsKasseAusgabenDetailsDruck
             ' then the system default printer. The result is written back to Druckername, so a
             ' later call on the same object keeps it.
             If Trim(Druckername) = "" Then
-                Druckername = ParentFormAusdrucke.ProgVars.KassenAbschlussDrucker
+                Druckername = Belletra.Basis.Variables.GlobalVar.KassenAbschlussDrucker
                 If Trim(Druckername) = "" Then
                     Dim prdoc As New System.Drawing.Printing.PrintDocument
                     Druckername = prdoc.PrinterSettings.PrinterName

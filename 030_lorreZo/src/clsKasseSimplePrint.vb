@@ -70,9 +70,9 @@ Public Class clsKasseSimplePrint
                 ' For a remote printer, the text CutBeforeChar takes around "(" is searched in the
                 ' installed printer names. The first match replaces Druckername and is written to
                 ' the printer file. With no match, nothing changes.
-                If ProgVars.RemoteDruckerAktiv AndAlso Druckername.Contains(ProgVars.RemoteDruckernameErkennungstext) Then
+                If Belletra.Basis.Variables.GlobalVar.RemoteDruckerAktiv AndAlso Druckername.Contains(Belletra.Basis.Variables.GlobalVar.RemoteDruckernameErkennungstext) Then
                     Dim DruckerNameTemp As String = Druckername.ToString
-                    Dim DruckerSerialNummer As String = Trim(Belletra.Basis.Datentypen.UtilString.CutBeforeChar(DruckerNameTemp, "(", "l"))
+                    Dim DruckerSerialNummer As String = Trim(Quatero.Basis.Datentypen.UtilString.CutBeforeChar(DruckerNameTemp, "(", "l"))
                     Dim DruckerListe = Drawing.Printing.PrinterSettings.InstalledPrinters
                     For Each Drucker As String In DruckerListe
                         If Drucker.Contains(DruckerSerialNummer) Then

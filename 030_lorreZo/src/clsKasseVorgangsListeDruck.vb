@@ -49,7 +49,7 @@ Public Class clsKasseVorgangsListeDruck
         InsertFirmenDatenAsVariables(firma)
 
         'Konkretisierung des Druckerauswahls
-        Dim KassenAbschlussDrucker As String = ProgVars.KassenAbschlussDrucker()
+        Dim KassenAbschlussDrucker As String = Belletra.Basis.Variables.GlobalVar.KassenAbschlussDrucker()
         ' A blank closing printer falls back to the Windows default printer, which a new
         ' PrintDocument reports.
         If Trim(KassenAbschlussDrucker) = "" Then

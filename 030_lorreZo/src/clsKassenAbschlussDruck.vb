@@ -1,7 +1,7 @@
 Option Compare Text
 Imports combit.ListLabel25
 Imports System.Data.SqlClient
-Imports Belletra.Basis
+Imports Quatero.Basis
 Imports Belletra.Basis.Variables
 Imports System.Drawing.Printing
 
@@ -140,7 +140,7 @@ Public Class clsKassenAbschlussDruck
         ' The printer is chosen in this order: the Druckername property, then the configured
         ' closing printer, then the Windows default printer of a new PrintDocument.
         If Trim(Druckername) = "" Then
-            Druckername = Me.ParentFormAusdrucke.ProgVars.KassenAbschlussDrucker
+            Druckername = Belletra.Basis.Variables.GlobalVar.KassenAbschlussDrucker
             If Trim(Druckername) = "" Then
                 Dim myPrintdoc As New PrintDocument
                 Druckername = myPrintdoc.PrinterSettings.PrinterName
@@ -153,12 +153,12 @@ Public Class clsKassenAbschlussDruck
         ParentFormAusdrucke.objLL.Core.LlSetPrinterInPrinterFile(LlProject.List, Me.ParentFormAusdrucke.ProgVars.GetDateinameAllgemein(getAbschlussVorlagenPfad), CType(-1, LlPrinterIndex), Me.Druckername, CType(0, LlSetPrinterInPrinterFileModes))
 
 
-        If Me.ParentFormAusdrucke.ProgVars.RemoteDruckerAktiv = True Then
+        If Belletra.Basis.Variables.GlobalVar.RemoteDruckerAktiv = True Then
 
             ' Remote printer names are cut with CutBeforeChar at "(" and matched against the
             ' installed printers. The first installed name containing that part is used and
             ' written to the printer file again. Without a match, the printer set above stays.
-            If Me.Druckername.Contains(Me.ParentFormAusdrucke.ProgVars.RemoteDruckernameErkennungstext) Then
+            If Me.Druckername.Contains(Belletra.Basis.Variables.GlobalVar.RemoteDruckernameErkennungstext) Then
 
                 Dim sort As String = Me.Druckername.ToString
                 Dim druck As String = Trim(Datentypen.UtilString.CutBeforeChar(sort, "(", "l"))

@@ -1,10 +1,10 @@
 Option Compare Text
 
-Imports LiBraS.Artikel.Datenzugriff.tblAuftrag_Formular_NeuTableAdapters
+Imports Quatero.Basis.DataSets.tblAuftrag_Formular_NeuTableAdapters
 Imports combit.ListLabel25
 Imports System.Data.SqlClient
 Imports Quatero.Basis.Datenbank
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Datentypen
 Imports LiBraS.Artikel.Datenzugriff
 Imports Quatero.Basis
 
@@ -12,7 +12,7 @@ Imports System.IO
 Imports System.Text
 Imports Belletra.Basis.Variables
 Imports PrinterAPILibrary
-Imports Belletra.Basis.Registry
+Imports Quatero.Basis.Registry
 Imports Belletra.Basis
 
 
@@ -215,7 +215,7 @@ Public Class clsKassenBelegDruck
     Private Function LoadDaten(KassenNr As Integer, BelegNr As Int64) As DataSet
         Dim objVerb As New SqlConnection
         Dim objTELetztesZahlbereich As New tblAuftrag_Formular_NeuTableAdapters.Auftrag_Formular_NeuTableAdapter
-        Dim objBLetztesZahlbereich As LiBraS.Artikel.Datenzugriff.tblAuftrag_Formular_Neu.Auftrag_Formular_NeuDataTable
+        Dim objBLetztesZahlbereich As Quatero.Basis.DataSets.tblAuftrag_Formular_Neu.Auftrag_Formular_NeuDataTable
         Dim newDruckvorlage As RegistrierteDruckvorlagen.DruckFormnummern
         Dim blnMaerzStarter As Boolean = False
         Dim blnKundendatenOhneEintrag As Boolean = False
@@ -300,10 +300,10 @@ Public Class clsKassenBelegDruck
                     ftaSignatur = Belletra.POS.FiskalyConnector.FiskalyClient.getFiskalyClient(tssVersion).GetTransaction(TransaktionsGuid, GlobalVar.Fiskaly_TssID)
                     If ftaSignatur Is Nothing Then
                         'zweiter Fiskaly-Versuch mit anderer Version:
-                        If GlobalVar.Fiskaly_TssVersion = GlobaleVariablen.TssVersionType.V1 Then
-                            tssVersion = GlobaleVariablen.TssVersionType.V2
+                        If GlobalVar.Fiskaly_TssVersion = GlobaleVariablen.TssVersionType.TssVersionV1 Then
+                            tssVersion = GlobaleVariablen.TssVersionType.TssVersionV2
                         Else
-                            tssVersion = GlobaleVariablen.TssVersionType.V1
+                            tssVersion = GlobaleVariablen.TssVersionType.TssVersionV1
                         End If
                         ftaSignatur = Belletra.POS.FiskalyConnector.FiskalyClient.getFiskalyClient(tssVersion).GetTransaction(TransaktionsGuid, GlobalVar.Fiskaly_TssID)
                     End If
@@ -335,7 +335,7 @@ Public Class clsKassenBelegDruck
         ' Printer lookup order: explicit name, then the configured bon printer, then the Windows
         ' default printer.
         If Trim(DruckerName) = "" Then
-            DruckerName = ParentFormAusdrucke.ProgVars.Bondrucker
+            DruckerName = Belletra.Basis.Variables.GlobalVar.Bondrucker
             If Trim(DruckerName) = "" Then
                 Dim objDrDocument As New System.Drawing.Printing.PrintDocument
                 DruckerName = objDrDocument.PrinterSettings.PrinterName
@@ -547,7 +547,7 @@ Public Class clsKassenBelegDruck
                     blAdresseDrucken = True
                 Else
                     Try
-                        blAdresseDrucken = (Belletra.Basis.Datentypen.UtilDouble.NZ(objKassenBeleg.Rows(0).Item("ZahlungsBetrag"), 0) > GlobalVar.Kasse_AdrGrenzBetrag)
+                        blAdresseDrucken = (Quatero.Basis.Datentypen.UtilDouble.NZ(objKassenBeleg.Rows(0).Item("ZahlungsBetrag"), 0) > GlobalVar.Kasse_AdrGrenzBetrag)
                     Catch ex As Exception
                         blAdresseDrucken = False
                     End Try
@@ -605,17 +605,17 @@ Public Class clsKassenBelegDruck
                     If objKassenZahlung.Rows.Count > 1 Then
                         ' Amounts are ÜbergabeBetrag, the tendered amount, formatted "0.00". A
                         ' house currency of "EUR" is shown as "€".
-                        strZahlArtText = "Zahlungen:" & vbCrLf & CType(UtilInt.NZ(objKassenZahlung.Rows(i).Item("ZahlungsArt"), 0), KasseZahlungsArten).ToString & " " _
+                        strZahlArtText = "Zahlungen:" & vbCrLf & CType(UtilInt.NZ(objKassenZahlung.Rows(i).Item("ZahlungsArt"), 0), KasseEnums.eZahlungsArten).ToString & " " _
                         & Format(objKassenZahlung.Rows(i).Item("ÜbergabeBetrag"), "0.00") & " " & Replace(Belletra.Basis.Variables.GlobalVar.HausWährung, "EUR", "€")
                     Else
-                        strZahlArtText = "Zahlung: " & CType(UtilInt.NZ(objKassenZahlung.Rows(i).Item("ZahlungsArt"), 0), KasseZahlungsArten).ToString
+                        strZahlArtText = "Zahlung: " & CType(UtilInt.NZ(objKassenZahlung.Rows(i).Item("ZahlungsArt"), 0), KasseEnums.eZahlungsArten).ToString
                     End If
                 Else
                     ' A later row is skipped when its payment type name is already part of the
                     ' text (substring match). Two rows of the same type therefore show only the
                     ' first amount.
-                    If Not strZahlArtText.Contains(CType(UtilInt.NZ(objKassenZahlung.Rows(i).Item("ZahlungsArt"), 0), KasseZahlungsArten).ToString) Then
-                        strZahlArtText = strZahlArtText & vbCrLf & CType(UtilInt.NZ(objKassenZahlung.Rows(i).Item("ZahlungsArt"), 0), KasseZahlungsArten).ToString & " " _
+                    If Not strZahlArtText.Contains(CType(UtilInt.NZ(objKassenZahlung.Rows(i).Item("ZahlungsArt"), 0), KasseEnums.eZahlungsArten).ToString) Then
+                        strZahlArtText = strZahlArtText & vbCrLf & CType(UtilInt.NZ(objKassenZahlung.Rows(i).Item("ZahlungsArt"), 0), KasseEnums.eZahlungsArten).ToString & " " _
                         & Format(objKassenZahlung.Rows(i).Item("ÜbergabeBetrag"), "0.00") & " " & Replace(Belletra.Basis.Variables.GlobalVar.HausWährung, "EUR", "€")
                     End If
                 End If
@@ -792,7 +792,7 @@ Public Class clsKassenBelegDruck
                 ' UtilString.CutBeforeChar returns it) is matched against the installed printers.
                 ' The first installed name containing it is written into the project file and
                 ' replaces m_DruckerName.
-                If ParentFormAusdrucke.ProgVars.RemoteDruckerAktiv AndAlso m_DruckerName.Contains(ParentFormAusdrucke.ProgVars.RemoteDruckernameErkennungstext) Then
+                If Belletra.Basis.Variables.GlobalVar.RemoteDruckerAktiv AndAlso m_DruckerName.Contains(Belletra.Basis.Variables.GlobalVar.RemoteDruckernameErkennungstext) Then
                     'wenn ein RemoteDrucker übergeben wird, dann das eine exakte Anpassen:
                     Dim druckerNameEbene As String
                     druckerNameEbene = Trim(UtilString.CutBeforeChar(DruckerName.ToString, "(", "l"))
@@ -823,7 +823,7 @@ Public Class clsKassenBelegDruck
     End Function
 
     'Prüft die Sichherheitsdaten aus der Transaktion und fügt sie der Liste ein:
-    Private Sub InsertKassenSichV_Daten(daten As Belletra.Basis.tblKasse_TSE_Daten.Kasse_TSE_DatenRow)
+    Private Sub InsertKassenSichV_Daten(daten As Belletra.POS.tblKasse_TSE_Daten.Kasse_TSE_DatenRow)
         ' All signature variables are always defined, empty when there is no data, so the template
         ' can reference them in every case.
         If daten IsNot Nothing Then

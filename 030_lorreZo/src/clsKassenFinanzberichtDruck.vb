@@ -85,7 +85,7 @@ Public Class clsKassenFinanzberichtDruck
                 ' An empty Druckername (Trim of Nothing gives "") falls back to the till closing
                 ' printer, then to the Windows default. The result is written back to the
                 ' property.
-                Druckername = ProgVars.KassenAbschlussDrucker
+                Druckername = Belletra.Basis.Variables.GlobalVar.KassenAbschlussDrucker
                 If Trim(Druckername) = "" Then
                     Dim PrintDoc As New Drawing.Printing.PrintDocument
                     Druckername = PrintDoc.PrinterSettings.PrinterName
@@ -96,15 +96,15 @@ Public Class clsKassenFinanzberichtDruck
             objLL.Core.LlSetPrinterDefaultsDir(ProgVars.LokalerPfad & "FORMULAR\")
             objLL.Core.LlSetPrinterInPrinterFile(combit.ListLabel25.LlProject.List, ProgVars.GetDateinameAllgemein("$Daten$Formular\KassenFinanzbericht.lst"), CType(-1, combit.ListLabel25.LlPrinterIndex), Druckername, 0)
 
-            If ProgVars.RemoteDruckerAktiv Then
+            If Belletra.Basis.Variables.GlobalVar.RemoteDruckerAktiv Then
                 ' String.Contains compares case-sensitively regardless of Option Compare Text. The
                 ' first installed printer containing the extracted name wins; with no match, the
                 ' name set above stays.
-                If Druckername.Contains(ProgVars.RemoteDruckernameErkennungstext) Then
+                If Druckername.Contains(Belletra.Basis.Variables.GlobalVar.RemoteDruckernameErkennungstext) Then
                     'In unserem Fall : "Remote Drucker (Rechnername)"
                     Dim fertigerString As String = Druckername.ToString
                     'Nur den reinen Druckernamen extrahieren 
-                    Dim tmpName As String = Belletra.Basis.Datentypen.UtilString.CutBeforeChar(fertigerString, "(", "l")
+                    Dim tmpName As String = Quatero.Basis.Datentypen.UtilString.CutBeforeChar(fertigerString, "(", "l")
                     tmpName = Trim(tmpName)
                     For Each strPrinter As String In System.Drawing.Printing.PrinterSettings.InstalledPrinters
                         If strPrinter.Contains(tmpName) Then

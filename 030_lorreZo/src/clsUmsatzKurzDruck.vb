@@ -1,5 +1,5 @@
 Imports System.Data.SqlClient
-Imports Belletra.Basis
+Imports Quatero.Basis
 Imports combit.ListLabel25
 
 Public Class clsUmsatzKurzDruck

@@ -6,8 +6,8 @@ Imports Quatero.Basis
 Imports Quatero.Basis.Datenbank
 Imports Quatero.Basis.Forms
 Imports Belletra.Basis.ObjectHandler
-Imports Belletra.Basis.Registry
-Imports Belletra.Basis.Datentypen
+Imports Quatero.Basis.Registry
+Imports Quatero.Basis.Datentypen
 Imports Belletra.Basis.Funktionen
 Imports Belletra.Basis.Enumerationen
 Imports Belletra.Basis.Variables
@@ -308,8 +308,8 @@ Public Class Form1
     End Sub
 
     Private Sub Button11_Click(sender As System.Object, e As System.EventArgs)
-        Dim objNum As New Belletra.Basis.Nummernkreise
-        objNum.BelegArt = Belletra.Basis.Nummernkreise.Beleg.Bon
+        Dim objNum As New Quatero.Basis.Nummernkreise
+        objNum.BelegArt = Quatero.Basis.Nummernkreise.Beleg.Kassenbeleg
         Dim x As String = objNum.NeueNummer
 
     End Sub
@@ -453,7 +453,7 @@ Public Class Form1
             If s <> "PASSWORT_PLATZHALTER" Then
                 ' After the message, End stops the process at once. FormClosing handlers and
                 ' Dispose do not run.
-                EvrovanMsgBox.Show("Password nicht korrekt, Aktion wird abgebrochen", EvrovanMsgBoxStyle.OKOnly)
+                EvrovanMsgBox.Show("Password nicht korrekt, Aktion wird abgebrochen", EvrovanMsgBoxStyle.ButtonOKOnly)
                 End
             End If
         End If

@@ -1,7 +1,8 @@
 ' STAND-IN: the report part of combit List & Label 25 (a report renderer that can't be had here),
 ' with only the members the code calls. It renders no layout: Print raises the definition events
 ' as the real engine does (new page, one new line per data row, each variable and field) and then
-' writes the variables and the rows of fields it was handed, as plain text, to one file: for an
+' writes the variables and the rows of fields it was handed (each followed by the rows of the tables
+' related to it), as plain text, to one file: for an
 ' export to ExportPath\ExportFile, for a print or preview to <temp path>\<project name>.txt. The
 ' designer opens nothing: Design raises the definition events in design mode and returns as the
 ' real one does when closed. The job calls of the core (LlPrintStart, LlPrint, LlPrintFields,
@@ -340,10 +341,15 @@ Namespace Global.combit.ListLabel25
         ''' <summary>The file a print writes to: the export target, or the project's name in the temp path.</summary>
         Public ReadOnly Property OutputFile As String
             Get
-                If AutoDestination = LlPrintMode.Export Then Return Path.Combine(ExportOptions(LlExportOption.ExportPath), ExportOptions(LlExportOption.ExportFile))
-                Return Path.Combine(Core.TempPath, Path.GetFileNameWithoutExtension(If(AutoProjectFile, "ListLabel")) & ".txt")
+                If AutoDestination = LlPrintMode.Export Then Return Path.Combine(LocalPath(ExportOptions(LlExportOption.ExportPath)), ExportOptions(LlExportOption.ExportFile))
+                Return Path.Combine(LocalPath(Core.TempPath), Path.GetFileNameWithoutExtension(LocalPath(If(AutoProjectFile, "ListLabel"))) & ".txt")
             End Get
         End Property
+
+        ''' <summary>A path as the program writes it (Windows separators) in this system's form.</summary>
+        Private Shared Function LocalPath(ByVal p As String) As String
+            Return If(p, "").Replace("\"c, Path.DirectorySeparatorChar)
+        End Function
 
         ''' <summary>The rows of the bound data: the table named by DataMember, else the first one.</summary>
         Private Function DataRows() As DataRow()
@@ -401,8 +407,26 @@ Namespace Global.combit.ListLabel25
                 RaiseEvent AutoDefineNewLine(Me, New AutoDefineNewLineEventArgs(False))
                 sb.AppendLine("[Row " & (i + 1) & "]")
                 WriteElements(sb, Fields)
+                If rows IsNot Nothing Then WriteChildRows(sb, rows(i), "Row " & (i + 1))
             Next
             WriteOutput(sb)
+        End Sub
+
+        ''' <summary>The rows of each table related to the row (first relation per table), as a list in the report prints them.</summary>
+        Private Shared Sub WriteChildRows(ByVal sb As StringBuilder, ByVal row As DataRow, ByVal Titel As String)
+            Dim gedruckt As New List(Of DataTable)
+            For Each rel As DataRelation In row.Table.ChildRelations
+                If gedruckt.Contains(rel.ChildTable) Then Continue For
+                gedruckt.Add(rel.ChildTable)
+                Dim n As Integer = 0
+                For Each child As DataRow In row.GetChildRows(rel)
+                    n += 1
+                    sb.AppendLine("[" & Titel & "." & rel.ChildTable.TableName & " " & n & "]")
+                    For Each col As DataColumn In rel.ChildTable.Columns
+                        sb.AppendLine(rel.ChildTable.TableName & "." & col.ColumnName & "=" & Convert.ToString(child(col)))
+                    Next
+                Next
+            Next
         End Sub
 
         Public Sub Design()

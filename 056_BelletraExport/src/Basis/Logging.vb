@@ -19,6 +19,9 @@ Namespace Global.Belletra.Basis
             DSFinVK
             HardwareModul
             WebBestell
+            DruckEngine
+            ArtikelStamm
+            Inventur
         End Enum
 
         ''' <summary>Level of an entry; the values are those of Quatero.Basis.ProgLog.Wichtigkeit, which takes them.</summary>

@@ -189,6 +189,18 @@ Partial Public Class tblKasse_TSE_Daten
         
         Private columnSignatur_Counter As System.Data.DataColumn
         
+        Private columnSignatur_Algorithmus As System.Data.DataColumn
+        
+        Private columnSignatur_PublicKey As System.Data.DataColumn
+        
+        Private columnZeitformat As System.Data.DataColumn
+        
+        Private columnZertifikat_Seriennummer As System.Data.DataColumn
+        
+        Private columnClient_Seriennummer As System.Data.DataColumn
+        
+        Private columnQrCodeData As System.Data.DataColumn
+        
         Public Sub New()
             MyBase.New
             Me.TableName = "Kasse_TSE_Daten"
@@ -278,6 +290,42 @@ Partial Public Class tblKasse_TSE_Daten
             End Get
         End Property
         
+        Public ReadOnly Property Signatur_AlgorithmusColumn() As System.Data.DataColumn
+            Get
+                Return Me.columnSignatur_Algorithmus
+            End Get
+        End Property
+        
+        Public ReadOnly Property Signatur_PublicKeyColumn() As System.Data.DataColumn
+            Get
+                Return Me.columnSignatur_PublicKey
+            End Get
+        End Property
+        
+        Public ReadOnly Property ZeitformatColumn() As System.Data.DataColumn
+            Get
+                Return Me.columnZeitformat
+            End Get
+        End Property
+        
+        Public ReadOnly Property Zertifikat_SeriennummerColumn() As System.Data.DataColumn
+            Get
+                Return Me.columnZertifikat_Seriennummer
+            End Get
+        End Property
+        
+        Public ReadOnly Property Client_SeriennummerColumn() As System.Data.DataColumn
+            Get
+                Return Me.columnClient_Seriennummer
+            End Get
+        End Property
+        
+        Public ReadOnly Property QrCodeDataColumn() As System.Data.DataColumn
+            Get
+                Return Me.columnQrCodeData
+            End Get
+        End Property
+        
         Public Default ReadOnly Property Item(ByVal index As Integer) As Kasse_TSE_DatenRow
             Get
                 Return CType(Me.Rows(index),Kasse_TSE_DatenRow)
@@ -296,9 +344,9 @@ Partial Public Class tblKasse_TSE_Daten
             Me.Rows.Add(row)
         End Sub
         
-        Public Overloads Function AddKasse_TSE_DatenRow(ByVal KassenNr As Integer, ByVal BelegNr As Integer, ByVal TransaktionsGUID As String, ByVal TseGuid As String, ByVal Transaktionsnummer As Integer, ByVal Start As Date, ByVal Ende As Date, ByVal Signatur As String, ByVal Signatur_Counter As Long) As Kasse_TSE_DatenRow
+        Public Overloads Function AddKasse_TSE_DatenRow(ByVal KassenNr As Integer, ByVal BelegNr As Integer, ByVal TransaktionsGUID As String, ByVal TseGuid As String, ByVal Transaktionsnummer As Integer, ByVal Start As Date, ByVal Ende As Date, ByVal Signatur As String, ByVal Signatur_Counter As Long, ByVal Signatur_Algorithmus As String, ByVal Signatur_PublicKey As String, ByVal Zeitformat As String, ByVal Zertifikat_Seriennummer As String, ByVal Client_Seriennummer As String, ByVal QrCodeData As String) As Kasse_TSE_DatenRow
             Dim rowKasse_TSE_DatenRow As Kasse_TSE_DatenRow = CType(Me.NewRow,Kasse_TSE_DatenRow)
-            rowKasse_TSE_DatenRow.ItemArray = New Object() {KassenNr, BelegNr, TransaktionsGUID, TseGuid, Transaktionsnummer, Start, Ende, Signatur, Signatur_Counter}
+            rowKasse_TSE_DatenRow.ItemArray = New Object() {KassenNr, BelegNr, TransaktionsGUID, TseGuid, Transaktionsnummer, Start, Ende, Signatur, Signatur_Counter, Signatur_Algorithmus, Signatur_PublicKey, Zeitformat, Zertifikat_Seriennummer, Client_Seriennummer, QrCodeData}
             Me.Rows.Add(rowKasse_TSE_DatenRow)
             Return rowKasse_TSE_DatenRow
         End Function
@@ -323,6 +371,12 @@ Partial Public Class tblKasse_TSE_Daten
             Me.columnEnde = Me.Columns("Ende")
             Me.columnSignatur = Me.Columns("Signatur")
             Me.columnSignatur_Counter = Me.Columns("Signatur_Counter")
+            Me.columnSignatur_Algorithmus = Me.Columns("Signatur_Algorithmus")
+            Me.columnSignatur_PublicKey = Me.Columns("Signatur_PublicKey")
+            Me.columnZeitformat = Me.Columns("Zeitformat")
+            Me.columnZertifikat_Seriennummer = Me.Columns("Zertifikat_Seriennummer")
+            Me.columnClient_Seriennummer = Me.Columns("Client_Seriennummer")
+            Me.columnQrCodeData = Me.Columns("QrCodeData")
         End Sub
         
         Private Sub InitClass()
@@ -344,6 +398,18 @@ Partial Public Class tblKasse_TSE_Daten
             Me.Columns.Add(Me.columnSignatur)
             Me.columnSignatur_Counter = New System.Data.DataColumn("Signatur_Counter", GetType(Long), Nothing, System.Data.MappingType.Element)
             Me.Columns.Add(Me.columnSignatur_Counter)
+            Me.columnSignatur_Algorithmus = New System.Data.DataColumn("Signatur_Algorithmus", GetType(String), Nothing, System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnSignatur_Algorithmus)
+            Me.columnSignatur_PublicKey = New System.Data.DataColumn("Signatur_PublicKey", GetType(String), Nothing, System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnSignatur_PublicKey)
+            Me.columnZeitformat = New System.Data.DataColumn("Zeitformat", GetType(String), Nothing, System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnZeitformat)
+            Me.columnZertifikat_Seriennummer = New System.Data.DataColumn("Zertifikat_Seriennummer", GetType(String), Nothing, System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnZertifikat_Seriennummer)
+            Me.columnClient_Seriennummer = New System.Data.DataColumn("Client_Seriennummer", GetType(String), Nothing, System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnClient_Seriennummer)
+            Me.columnQrCodeData = New System.Data.DataColumn("QrCodeData", GetType(String), Nothing, System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnQrCodeData)
             Me.columnKassenNr.AllowDBNull = false
             Me.columnBelegNr.AllowDBNull = false
         End Sub
@@ -513,6 +579,84 @@ Partial Public Class tblKasse_TSE_Daten
             End Set
         End Property
         
+        Public Property Signatur_Algorithmus() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableKasse_TSE_Daten.Signatur_AlgorithmusColumn),String)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableKasse_TSE_Daten.Signatur_AlgorithmusColumn) = value
+            End Set
+        End Property
+        
+        Public Property Signatur_PublicKey() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableKasse_TSE_Daten.Signatur_PublicKeyColumn),String)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableKasse_TSE_Daten.Signatur_PublicKeyColumn) = value
+            End Set
+        End Property
+        
+        Public Property Zeitformat() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableKasse_TSE_Daten.ZeitformatColumn),String)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableKasse_TSE_Daten.ZeitformatColumn) = value
+            End Set
+        End Property
+        
+        Public Property Zertifikat_Seriennummer() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableKasse_TSE_Daten.Zertifikat_SeriennummerColumn),String)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableKasse_TSE_Daten.Zertifikat_SeriennummerColumn) = value
+            End Set
+        End Property
+        
+        Public Property Client_Seriennummer() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableKasse_TSE_Daten.Client_SeriennummerColumn),String)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableKasse_TSE_Daten.Client_SeriennummerColumn) = value
+            End Set
+        End Property
+        
+        Public Property QrCodeData() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableKasse_TSE_Daten.QrCodeDataColumn),String)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableKasse_TSE_Daten.QrCodeDataColumn) = value
+            End Set
+        End Property
+        
         Public Function IsTransaktionsGUIDNull() As Boolean
             Return Me.IsNull(Me.tableKasse_TSE_Daten.TransaktionsGUIDColumn)
         End Function
@@ -567,6 +711,54 @@ Partial Public Class tblKasse_TSE_Daten
         
         Public Sub SetSignatur_CounterNull()
             Me(Me.tableKasse_TSE_Daten.Signatur_CounterColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IsSignatur_AlgorithmusNull() As Boolean
+            Return Me.IsNull(Me.tableKasse_TSE_Daten.Signatur_AlgorithmusColumn)
+        End Function
+        
+        Public Sub SetSignatur_AlgorithmusNull()
+            Me(Me.tableKasse_TSE_Daten.Signatur_AlgorithmusColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IsSignatur_PublicKeyNull() As Boolean
+            Return Me.IsNull(Me.tableKasse_TSE_Daten.Signatur_PublicKeyColumn)
+        End Function
+        
+        Public Sub SetSignatur_PublicKeyNull()
+            Me(Me.tableKasse_TSE_Daten.Signatur_PublicKeyColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IsZeitformatNull() As Boolean
+            Return Me.IsNull(Me.tableKasse_TSE_Daten.ZeitformatColumn)
+        End Function
+        
+        Public Sub SetZeitformatNull()
+            Me(Me.tableKasse_TSE_Daten.ZeitformatColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IsZertifikat_SeriennummerNull() As Boolean
+            Return Me.IsNull(Me.tableKasse_TSE_Daten.Zertifikat_SeriennummerColumn)
+        End Function
+        
+        Public Sub SetZertifikat_SeriennummerNull()
+            Me(Me.tableKasse_TSE_Daten.Zertifikat_SeriennummerColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IsClient_SeriennummerNull() As Boolean
+            Return Me.IsNull(Me.tableKasse_TSE_Daten.Client_SeriennummerColumn)
+        End Function
+        
+        Public Sub SetClient_SeriennummerNull()
+            Me(Me.tableKasse_TSE_Daten.Client_SeriennummerColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IsQrCodeDataNull() As Boolean
+            Return Me.IsNull(Me.tableKasse_TSE_Daten.QrCodeDataColumn)
+        End Function
+        
+        Public Sub SetQrCodeDataNull()
+            Me(Me.tableKasse_TSE_Daten.QrCodeDataColumn) = System.Convert.DBNull
         End Sub
     End Class
     
