@@ -2131,7 +2131,7 @@ CREATE TABLE [dbo].[Auftrag] (
     [ME_inNeueZeile] BIT NULL,
     [MengeInPaketen] BIT NULL,
     [STLBKeyDrucken] BIT NULL,
-    [VorgabeMinutenWahl] TINYINT NULL,
+    [VorgabeMinutenWahl] NVARCHAR(10) NULL,
     [SBAutomatischAbziehen] BIT NULL,
     [AnzahlDeckblattSeiten] SMALLINT NULL,
     [ExterneBemerkung] NVARCHAR(MAX) NULL,
@@ -2157,7 +2157,7 @@ CREATE TABLE [dbo].[Auftrag] (
     [RTFAlsANSIDrucken] BIT NULL,
     [VertretenDurch_Kunde] NVARCHAR(MAX) NULL,
     [VertretenDurch_Anschrift] NVARCHAR(MAX) NULL,
-    [InAuftragGewechselt] BIT NULL,
+    [InAuftragGewechselt] DATETIME NULL,
     [AngebotGesperrt] BIT NULL,
     [RundungVerwenden] BIT NULL,
     [Wechselkurs] FLOAT NULL,
@@ -4956,4 +4956,15 @@ IF OBJECT_ID(N'dbo.KT_ABA_Notebook') IS NULL
 CREATE TABLE [dbo].[KT_ABA_Notebook] (
     [AuftragGUID] nvarchar(50) NOT NULL PRIMARY KEY, [KopfNummer] nvarchar(50) NULL,
     [AusstattungXML] nvarchar(max) NULL, [MesswerteXML] nvarchar(max) NULL);
+GO
+
+-- Links of the measuring app's positions to the project order's positions (022,
+-- tblAuftrag_Pos_AufmassApp_Link): the app counter of sender SenderID became position LfdZaehler.
+IF OBJECT_ID(N'dbo.Auftrag_Pos_AufmassApp_Link') IS NULL
+CREATE TABLE dbo.Auftrag_Pos_AufmassApp_Link (
+    [SenderID] int NOT NULL,
+    [AuftragNr] nvarchar(10) NOT NULL,
+    [AppLfdZaehler] int NOT NULL,
+    [LfdZaehler] int NOT NULL,
+    PRIMARY KEY ([SenderID], [AuftragNr], [AppLfdZaehler]))
 GO

@@ -410,7 +410,7 @@ Partial Class frmKurzBrief
         Me.SBGrid.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn18)
         Me.SBGrid.EvrovanDGVEditColumns = Nothing
         Me.SBGrid.EvrovanDGVRegistryKey = ""
-        Me.SBGrid.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Desktop
+        Me.SBGrid.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.SBGrid.EvrovanDGVStyle = True
         Me.SBGrid.Visible = False
         '

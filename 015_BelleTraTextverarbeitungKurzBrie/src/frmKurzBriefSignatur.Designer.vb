@@ -76,7 +76,7 @@ Partial Class frmKurzBriefSignatur
         Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = Nothing
-        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SystemSettings_In_Registry
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         '
         'EvrovanBindingNavigator1
         '
@@ -148,7 +148,7 @@ Partial Class frmKurzBriefSignatur
         Me.BelletraDGVSignatur.EvrovanDGVColsNotInvisible = Nothing
         Me.BelletraDGVSignatur.EvrovanDGVEditColumns = Nothing
         Me.BelletraDGVSignatur.EvrovanDGVRegistryKey = "EvrovanForm_BelletraDGVSignatur"
-        Me.BelletraDGVSignatur.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SystemSettings_In_Registry
+        Me.BelletraDGVSignatur.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.BelletraDGVSignatur.EvrovanDGVStyle = True
         '
         'UserIDName
@@ -160,7 +160,7 @@ Partial Class frmKurzBriefSignatur
         Me.UserIDName.EvrovanDataBoundProzentBox = False
         Me.UserIDName.EvrovanFormatEnabled = False
         Me.UserIDName.EvrovanFormatString = "#,##0.00"
-        Me.UserIDName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.BeachteEigenschaft
+        Me.UserIDName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.UserIDName.EvrovanOnFocusCursorOnTextEnd = False
         Me.UserIDName.EvrovanOnFocusTextSelected = False
         Me.UserIDName.EvrovanProzentAusgabeAktivieren = False
@@ -211,7 +211,7 @@ Partial Class frmKurzBriefSignatur
         Me.txtUserID.EvrovanDataBoundProzentBox = False
         Me.txtUserID.EvrovanFormatEnabled = False
         Me.txtUserID.EvrovanFormatString = "#,##0.00"
-        Me.txtUserID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.BeachteEigenschaft
+        Me.txtUserID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtUserID.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtUserID.EvrovanOnFocusTextSelected = False
         Me.txtUserID.EvrovanProzentAusgabeAktivieren = False
@@ -284,7 +284,7 @@ Partial Class frmKurzBriefSignatur
         Me.SignaturBezeichnung.EvrovanDataBoundProzentBox = False
         Me.SignaturBezeichnung.EvrovanFormatEnabled = False
         Me.SignaturBezeichnung.EvrovanFormatString = "#,##0.00"
-        Me.SignaturBezeichnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.BeachteEigenschaft
+        Me.SignaturBezeichnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.SignaturBezeichnung.EvrovanOnFocusCursorOnTextEnd = False
         Me.SignaturBezeichnung.EvrovanOnFocusTextSelected = False
         Me.SignaturBezeichnung.EvrovanProzentAusgabeAktivieren = False

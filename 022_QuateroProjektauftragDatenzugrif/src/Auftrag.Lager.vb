@@ -274,7 +274,7 @@ Public Class evrovanProjektauftragLager
 
         If tbl.Rows.Count = 0 Then
             ' The stored status is mapped by GetStatusFürUnterpos, not the raw order status.
-            tbl.AddAuftrag_LagerbuchungRow(intLagerBuchID, AuftragNr, SonstKey, evrovanProjektauftrag.GetStatusFürUnterpos(AuftragStatus), LfdZaehler, UPosLfdNummer)
+            tbl.AddAuftrag_LagerbuchungRow(intLagerBuchID, AuftragNr, SonstKey, evrovanProjektauftrag.GetStatusFürUnterpos(AuftragStatus), LfdZaehler, UPosLfdNummer, intLagerBuchID)
         Else
             With DirectCast(tbl.Rows(0), tblAuftrag_LagerBuchung.Auftrag_LagerbuchungRow)
                 .AuftragNr = AuftragNr

@@ -638,7 +638,7 @@ Public Class clsABRechnungModel
         MyBase.WertInXMLNode(XMLnode, Row.AusgabeBez, "Ausgabetext", True)
 
         MyBase.WertInXMLNode(XMLnode, Row.AbzugBetrag, "Abzugbetrag", True)
-        MyBase.WertInXMLNode(XMLnode, Row.AB_Netto, "AB_NettoAbziehen", True)
+        MyBase.WertInXMLNode(XMLnode, CStr(Row.AB_Netto), "AB_NettoAbziehen", True)
 
         Dim XMLPositionenNode As System.Xml.XmlNode = Ziel.OwnerDocument.CreateElement("Positionen")
         XMLnode.AppendChild(XMLPositionenNode)
@@ -920,9 +920,9 @@ Public Class clsABRechnungModel
             If Value = "" Then
                 ' Written straight to the database on its own connection, not through
                 ' SaveChanges. An empty value deletes the entry.
-                Quatero.ProjektRegieauftrag.Basis.evrovanProjektauftragSonstigeDaten.AuftragDeleteSonstigeDaten(Datenbank.SqlConnect.GetSqlCon, Projektauftrag.AuftragNr, evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.Verkäufer, Row.RechnungNr, 60, True)
+                evrovanProjektauftragSonstigeDaten.AuftragDeleteSonstigeDaten(Datenbank.SqlConnect.GetSqlCon, Projektauftrag.AuftragNr, evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.Verkäufer, Row.RechnungNr, 60, True)
             Else
-                Quatero.ProjektRegieauftrag.Basis.evrovanProjektauftragSonstigeDaten.AuftragSaveSonstigeDaten(Datenbank.SqlConnect.GetSqlCon, Projektauftrag.AuftragNr, evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.Verkäufer, Value, Row.RechnungNr, 60, True)
+                evrovanProjektauftragSonstigeDaten.AuftragSaveSonstigeDaten(Datenbank.SqlConnect.GetSqlCon, Projektauftrag.AuftragNr, evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.Verkäufer, Value, Row.RechnungNr, 60, True)
             End If
             strVerkäufer = Value
             PropertyChanged("Verkäufer")
@@ -1294,11 +1294,11 @@ Public Class clsABRechnungModel
     ''' </summary>
     Public Sub AddToXRechnungMeldungen(ByVal L As List(Of clsPositionFehlerWarnung))
         If LeitwegID = "" Then
-            L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.LeitwegidEmpfänger, "LeitwegID fehlt"))
+            L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.LeitwegIDFehlt, "LeitwegID fehlt"))
         End If
 
         If Not Adresse1.LKZGueltig Then
-            L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.LKZEmpfänger, "Ungültiges Länderkennzeichen angegeben '" & Adresse1.Land & "'"))
+            L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.LaenderKZFehlerhaft, "Ungültiges Länderkennzeichen angegeben '" & Adresse1.Land & "'"))
         End If
 
         If Projektauftrag.ProjektRegieVorgaben.AUFTR_SachbearbProStatus Then
@@ -1309,7 +1309,7 @@ Public Class clsABRechnungModel
         ' order.
         If (Projektauftrag.ProjektRegieVorgaben.AUFTR_SachbearbProStatus AndAlso Sachbearbeiter = "") _
         OrElse (Not Projektauftrag.ProjektRegieVorgaben.AUFTR_SachbearbProStatus AndAlso Projektauftrag.Sachbearbeiter = "") Then
-            L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.KontaktPosList, "Sachbearbeiter muß angegeben werden"))
+            L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.SachbearbeiterFehlerhaft, "Sachbearbeiter muß angegeben werden"))
         Else
             ' Soll Telefonnummer und eMailadresse in XRechnung übernommen werden ?
             If AuswahlSachbearbeiter Is Nothing Then
@@ -1317,37 +1317,37 @@ Public Class clsABRechnungModel
                     Dim dt As Quatero.Basis.DataSets.tblAdressen.AdressenDataTable = da.GetDataByGruppe_LikeSuchname(4, Sachbearbeiter & "%")
                     If dt.Rows.Count > 1 Then
                         If Firmendaten.Telefon = "" Then
-                            L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.KontaktPosList, "Sachbearbeiter kann {0} Personal zugeordnet werden".Replace("{0}", "nicht eindeutig einem")))
+                            L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.SachbearbeiterFehlerhaft, "Sachbearbeiter kann {0} Personal zugeordnet werden".Replace("{0}", "nicht eindeutig einem")))
                         End If
                     Else
-                        L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.KontaktPosList, "Sachbearbeiter kann {0} Personal zugeordnet werden".Replace("{0}", "keinem")))
+                        L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.SachbearbeiterFehlerhaft, "Sachbearbeiter kann {0} Personal zugeordnet werden".Replace("{0}", "keinem")))
                     End If
                 End Using
                 If Firmendaten.Telefon = "" Then
-                    L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.KontaktPosSonstDaten, "In den Firmendaten wurde keine {0} angegeben".Replace("{0}", "Telefonnummer")))
+                    L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.EigeneTelefonNrFehlt, "In den Firmendaten wurde keine {0} angegeben".Replace("{0}", "Telefonnummer")))
                 Else
-                    L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.KontaktPosSonstDaten, "Telefonnummer der Firmendaten wird verwendet " & Firmendaten.Telefon))
+                    L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.EigeneTelefonNrFehlt, "Telefonnummer der Firmendaten wird verwendet " & Firmendaten.Telefon))
                 End If
                 If Firmendaten.eMail = "" Then
-                    L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.KontaktEmailAdresse, "In den Firmendaten wurde keine {0} angegeben".Replace("{0}", "eMail")))
+                    L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.eMailAbsenderFehlt, "In den Firmendaten wurde keine {0} angegeben".Replace("{0}", "eMail")))
                 Else
-                    L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.KontaktEmailAdresse, "eMail der Firmendaten wird verwendet " & Firmendaten.eMail))
+                    L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.eMailAbsenderFehlt, "eMail der Firmendaten wird verwendet " & Firmendaten.eMail))
                 End If
             Else
                 ' A selected clerk falls back to company data field by field, only where the
                 ' clerk's own entry is empty.
                 If AuswahlSachbearbeiter.Telefon = "" Then
                     If Firmendaten.Telefon = "" Then
-                        L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.KontaktPosSonstDaten, "In den Firmendaten wurde keine {0} angegeben".Replace("{0}", "Telefonnummer")))
+                        L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.EigeneTelefonNrFehlt, "In den Firmendaten wurde keine {0} angegeben".Replace("{0}", "Telefonnummer")))
                     Else
-                        L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.KontaktPosSonstDaten, "Telefonnummer der Firmendaten wird verwendet " & Firmendaten.Telefon))
+                        L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.EigeneTelefonNrFehlt, "Telefonnummer der Firmendaten wird verwendet " & Firmendaten.Telefon))
                     End If
                 End If
                 If AuswahlSachbearbeiter.eMail = "" Then
                     If Firmendaten.eMail = "" Then
-                        L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.KontaktEmailAdresse, "In den Firmendaten wurde keine {0} angegeben".Replace("{0}", "eMail")))
+                        L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.eMailAbsenderFehlt, "In den Firmendaten wurde keine {0} angegeben".Replace("{0}", "eMail")))
                     Else
-                        L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.KontaktEmailAdresse, "eMail der Firmendaten wird verwendet " & Firmendaten.eMail))
+                        L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.eMailAbsenderFehlt, "eMail der Firmendaten wird verwendet " & Firmendaten.eMail))
                     End If
                 End If
             End If

@@ -30,7 +30,7 @@ Public Class clsAufmassBlaetterCollection
     Public Function ImportFromAufmassApp(AbsenderID As Integer, XMLNode As XmlNode, ByRef AngelegteBlätter As Collection, SendeDatum As DateTime) As Boolean
         Dim NewBlattNode As XmlNode
         For Each NewBlattNode In XMLNode.ChildNodes
-            Using objImport = New ProgLog(ProgLog.EvrovanModul.ProjektRegie, $"ImportFromAufmassApp AuftragNr={Projektauftrag.AuftragNr}")
+            Using objImport = New ProgLog(ProgLog.EvrovanModul.Auftrag, $"ImportFromAufmassApp AuftragNr={Projektauftrag.AuftragNr}")
                 Try
                     If Not NewBlattNode("NeuesBlatt") Is Nothing AndAlso NewBlattNode("NeuesBlatt").InnerText = "1" Then
                         '######################################################
@@ -388,7 +388,7 @@ Public Class clsAufmassBlaetterCollection
             ' the package-position case, and with KopiereZuschlagPosLVMenge set every
             ' surcharge line qualifies.
             If Not ZuschlagRow Is Nothing AndAlso
-                (Not MyAuftragPos.IsPaketAnfang AndAlso MyAuftragPos.IsPaketPos) OrElse (MyAuftragPos.Projektauftrag.ProjektRegieVorgaben.AUFTR_Aufmass_KopiereZuschlagPosLVMenge AndAlso MyAuftragPos.ZeilenTyp = Global.Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.ZuAufschlag) Then
+                (Not MyAuftragPos.IsPaketAnfang AndAlso MyAuftragPos.IsPaketPos) OrElse (MyAuftragPos.Projektauftrag.ProjektRegieVorgaben.AUFTR_Aufmass_KopiereZuschlagPosLVMenge AndAlso MyAuftragPos.ZeilenTyp = Global.Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag) Then
                 If MyAuftragPos.MengeAufmass = 0 Then 'Nur wenn es nich Wert hatte
                     If MyAuftragPos.MengeAufmass <> MyAuftragPos.Menge Then
                         MyAuftragPos.MengeAufmass = MyAuftragPos.Menge
@@ -409,7 +409,7 @@ Public Class clsAufmassBlaetterCollection
             ' when it differs. The walk stops at BisPosition at the latest, and errors are
             ' swallowed.
             If MyAuftragPos.Projektauftrag.ProjektRegieVorgaben.AUFTR_Aufmass_KopiereZuschlagPosLVMenge Then
-                If MyAuftragPos.ZeilenTyp = Global.Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.ZuAufschlag Then
+                If MyAuftragPos.ZeilenTyp = Global.Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag Then
                     Try
                         Dim AuftragRow As clsAuftragPosition = MyAuftragPos.VonPosition
                         While AuftragRow IsNot Nothing

@@ -391,7 +391,7 @@ Public Class clsAufmassPosition
                     Next
                 End If
             End If
-            MyBase.PropertyChanged("Menge", "ProzentVerbraucht", "ProzentVerfuegbar", "DiffMengeKontrolliertemenge")
+            PropertyChanged("Menge", "ProzentVerbraucht", "ProzentVerfuegbar", "DiffMengeKontrolliertemenge")
 
         End Set
     End Property

@@ -160,7 +160,7 @@ Public Class clsAuftragAdresse
             Else
                 ' A null or unreadable AdrNummer reads as 0.
                 Try
-                    Return NZ(objAuftragAdrRow.AdrNummer)
+                    Return UtilInt.NZ(objAuftragAdrRow.AdrNummer)
                 Catch ex As Exception
                     Return 0
                 End Try
@@ -555,7 +555,7 @@ Public Class clsAuftragAdresse
             Else
                 ' Read from the master address (group 1) on every access. "" for numbers of 0 or
                 ' less.
-                Return NZ(SqlConnect.DLookUp("Bemerkung", "Adressen", "Nummer=" & Nummer & " AND Gruppe=1"))
+                Return UtilString.NZ(SqlConnect.DLookUp("Bemerkung", "Adressen", "Nummer=" & Nummer & " AND Gruppe=1"))
 
             End If
         End Get
@@ -1000,7 +1000,7 @@ Public Class clsAuftragAdresse
 
                 ' The billing e-mail always comes from the master address in group 1, whatever
                 ' AAdrGruppe was passed.
-                eMail_Rechnung = NZ(SqlConnect.DLookUp("RechnungsMail", "Adressen", "Gruppe=1 AND Nummer=" & AAdrNummer), "")
+                eMail_Rechnung = UtilString.NZ(SqlConnect.DLookUp("RechnungsMail", "Adressen", "Gruppe=1 AND Nummer=" & AAdrNummer), "")
             End If
             PropertyChanged("AdresseStamm")
         End If
@@ -1035,9 +1035,9 @@ Public Class clsAuftragAdresse
         ' ProjektDaten. All other types start with number 0.
         Me.objAuftragAdrRow = Projektauftrag.AuftragAdrRow(AuftragStatus, Me.SonstKey, AuftragAdrGruppe)
         If objAuftragAdrRow Is Nothing Then
-            If Me.AdrArtNr = 1 AndAlso NZ(Projektauftrag.ProjektDaten.AdrKunde) > 0 Then
+            If Me.AdrArtNr = 1 AndAlso UtilInt.NZ(Projektauftrag.ProjektDaten.AdrKunde) > 0 Then
                 ReadFromAdresse(1, Projektauftrag.ProjektDaten.AdrKunde, True)
-            ElseIf Me.AdrArtNr = 4 AndAlso NZ(Projektauftrag.ProjektDaten.AdrAuftragAnschrift) > 0 Then
+            ElseIf Me.AdrArtNr = 4 AndAlso UtilInt.NZ(Projektauftrag.ProjektDaten.AdrAuftragAnschrift) > 0 Then
                 ReadFromAdresse(1, Projektauftrag.ProjektDaten.AdrAuftragAnschrift, True)
             Else
                 Me.Nummer = 0
@@ -1160,7 +1160,7 @@ Public Class clsAuftragAdresse
                                     End If
                                 Next
                             End If
-                        Case evrovanProjektauftrag.TypAuftragStatus.StatusSchlussrechnung
+                        Case evrovanProjektauftrag.TypAuftragStatus.StatusSchlußRechnung
                     End Select
                     ' All loaded document lists are told to re-evaluate their difference flags,
                     ' whatever the status of this address.
@@ -1323,12 +1323,12 @@ Public Class clsAuftragAdresse
             ' match for the status is taken.
             If objeMail_RechnungRow Is Nothing OrElse objeMail_RechnungRow.RowState = DataRowState.Detached Then
                 Dim objDRC As List(Of tblAuftrag_SonstDaten.Auftrag_SonstDatenRow)
-                If AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.StatusSchlussrechnung OrElse AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.StatusRechnung Then
+                If AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.StatusSchlußRechnung OrElse AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.StatusAbschlagRechnung Then
                     objDRC = (From s As tblAuftrag_SonstDaten.Auftrag_SonstDatenRow In Projektauftrag.DTAuftragSonstDaten Where s.Status = AuftragStatus _
-                    AndAlso s.WertID = evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.eMail_Rechnung Select s).ToList
+                    AndAlso s.WertID = evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.eMailAdresseRechnung Select s).ToList
                 Else
                     objDRC = (From s As tblAuftrag_SonstDaten.Auftrag_SonstDatenRow In Projektauftrag.DTAuftragSonstDaten Where s.Status = AuftragStatus _
-                    AndAlso s.SonstKey = SonstKey AndAlso s.WertID = evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.eMail_Rechnung Select s).ToList
+                    AndAlso s.SonstKey = SonstKey AndAlso s.WertID = evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.eMailAdresseRechnung Select s).ToList
                 End If
                 If objDRC.Count > 0 Then
                     objeMail_RechnungRow = objDRC.First
@@ -1348,7 +1348,7 @@ Public Class clsAuftragAdresse
                 ' counts as a change. A missing row is added under this address's status and key.
                 If eMail_Rechnung <> value Then
                     If objeMail_RechnungRow Is Nothing Then
-                        objeMail_RechnungRow = Projektauftrag.DTAuftragSonstDaten.AddAuftrag_SonstDatenRow(AuftragNr, AuftragStatus, SonstKey, evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.eMail_Rechnung, value)
+                        objeMail_RechnungRow = Projektauftrag.DTAuftragSonstDaten.AddAuftrag_SonstDatenRow(AuftragNr, AuftragStatus, SonstKey, evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.eMailAdresseRechnung, value)
                     Else
                         objeMail_RechnungRow.Wert = value
                     End If
@@ -1360,7 +1360,7 @@ Public Class clsAuftragAdresse
     End Property
     Public ReadOnly Property Adresse_eMail_Rechnung() As String
         Get
-            Return NZ(SqlConnect.DLookUp("RechnungsMail", "Adressen", "Gruppe=1 AND Nummer=" & Nummer), "")
+            Return UtilString.NZ(SqlConnect.DLookUp("RechnungsMail", "Adressen", "Gruppe=1 AND Nummer=" & Nummer), "")
             'nur aus Stammadresse!
         End Get
     End Property

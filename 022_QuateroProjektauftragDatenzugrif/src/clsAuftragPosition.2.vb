@@ -94,7 +94,7 @@ Partial Public Class clsAuftragPosition
                 objNeueDELNotiz.AuftragNr = Me.AuftragNr
                 ' In search and service-directory status the note is keyed by NACHTRKZ instead
                 ' of SonstKey.
-                If Me.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.StatusSuche OrElse Me.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.StatusLeistverz Then
+                If Me.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.StatusSuche OrElse Me.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.StatusBlankett Then
                     objNeueDELNotiz.SonstKey = Me.NACHTRKZ
                 Else
                     objNeueDELNotiz.SonstKey = Me.SonstKey
@@ -403,7 +403,7 @@ Partial Public Class clsAuftragPosition
             If ParentPositionCollection IsNot Nothing AndAlso Unterpositionen IsNot Nothing AndAlso Unterpositionen.Count > 0 Then
                 CopyUnterpositionen(Me, Ziel)
             End If
-            If Kopieroptionen And Not ProjektRegieGlobals.TypPositionKopieroptionen.AuftrPosKopieroptionen.ohneDateilinks Then
+            If Kopieroptionen And Not ProjektRegieGlobals.TypPositionKopieroptionen.OhneDateilinks Then
                 If ParentPositionCollection IsNot Nothing AndAlso Dateilinks IsNot Nothing AndAlso Dateilinks.Count > 0 Then
                     CopyDateilinks(Me, Ziel)
                 End If

@@ -166,7 +166,7 @@ Partial Public Class clsAuftragPosition
         If a IsNot Nothing Then
             ' Copying to another order position always takes data, heating label, sub-positions,
             ' file links and DEL notes, with GAEB checking off.
-            WerteUebertragenZuAuftragPosition(a, ProjektRegieGlobals.TypPositionKopieroptionen.Daten Or ProjektRegieGlobals.TypPositionKopieroptionen.Heatinglabel Or ProjektRegieGlobals.TypPositionKopieroptionen.Unterpositionen Or ProjektRegieGlobals.TypPositionKopieroptionen.Dateilinks Or ProjektRegieGlobals.TypPositionKopieroptionen.DELNotizen, False)
+            WerteUebertragenZuAuftragPosition(a, ProjektRegieGlobals.TypPositionKopieroptionen.Daten Or ProjektRegieGlobals.TypPositionKopieroptionen.Heatinglabel Or ProjektRegieGlobals.TypPositionKopieroptionen.Unterpositionen Or ProjektRegieGlobals.TypPositionKopieroptionen.DateilinksKopieren Or ProjektRegieGlobals.TypPositionKopieroptionen.DELNotizen, False)
         Else
             MyBase.CopyTo(Ziel)
         End If
@@ -219,7 +219,7 @@ Partial Public Class clsAuftragPosition
 
         ' Empty lines produce no element at all, so a later import has nothing to recreate them
         ' from.
-        If Zeilentyp <> AuftragPositionsarten.Leerposition Then
+        If Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Z_Leerzeilen Then
             e = Ziel.OwnerDocument.CreateElement("Position")
             Ziel.AppendChild(e)
             clsXMLObjectPropertyConnector.DoExport(XMLExportDefinition, e)

@@ -282,15 +282,15 @@ Partial Public Class clsAuftragPosition
             'wenn es höherstufige Positionen gibt
             If CBool(HierarchieHöher(0)) Then Return False
             'nicht wenn es eine Pkt-Pos gibt
-            If Me.Zeilentyp = clsAuftragEnums.AuftragPositionsarten.Position Then Return False
+            If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Pauschalposition Then Return False
             'nicht bei Hierarchieposition
-            If Me.Zeilentyp = clsAuftragEnums.AuftragPositionsarten.Hierarchie Then Return False
+            If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Hierarchie Then Return False
             'nicht bei EInzelposition
-            If Me.Zeilentyp = clsAuftragEnums.AuftragPositionsarten.Einzelposition Then Return False
+            If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Einzelposition Then Return False
             'Nicht bei Gebührensatzposition
-            If Me.Zeilentyp = clsAuftragEnums.AuftragPositionsarten.Gebührensatzposition Then Return False
+            If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Gebührensatzposition Then Return False
             'Nicht bei Kopfdaten
-            If Me.Zeilentyp = clsAuftragEnums.AuftragPositionsarten.Kopfdaten Then Return False
+            If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Kopfdaten Then Return False
 
 
             Return True
@@ -305,18 +305,18 @@ Partial Public Class clsAuftragPosition
         Get
             If Me.objRow Is Nothing Then Return MyBase.SonstKey
             Select Case AuftragStatus
-                Case clsAuftragEnums.AuftragStatusArten.AuftragStatEingabe _
-                , clsAuftragEnums.AuftragStatusArten.Angebot
+                Case evrovanProjektauftrag.TypAuftragStatus.StatusBlankett _
+                , evrovanProjektauftrag.TypAuftragStatus.StatusAngebot
                     Return objRow("NACHTRKZ").ToString
-                Case clsAuftragEnums.AuftragStatusArten.Baustelle _
-                    , clsAuftragEnums.AuftragStatusArten.ProjektStatEingabe _
-                    , clsAuftragEnums.AuftragStatusArten.Kundeninfo
+                Case evrovanProjektauftrag.TypAuftragStatus.StatusAuftragBestätigung _
+                    , evrovanProjektauftrag.TypAuftragStatus.StatusMaterialBedarf _
+                    , evrovanProjektauftrag.TypAuftragStatus.StatusSchlußRechnung
                     Return ""
-                Case clsAuftragEnums.AuftragStatusArten.Rechnung
+                Case evrovanProjektauftrag.TypAuftragStatus.StatusAbschlagRechnung
                     Return objRow("RechnungNummer").ToString
-                Case clsAuftragEnums.AuftragStatusArten.Lieferung
+                Case evrovanProjektauftrag.TypAuftragStatus.StatusLieferschein
                     Return objRow("LieferscheinNummer").ToString
-                Case clsAuftragEnums.AuftragStatusArten.Gutschrift
+                Case evrovanProjektauftrag.TypAuftragStatus.StatusGutschrift
                     Return objRow("GutschriftNummer").ToString
                 Case Else
                     Return ""
@@ -329,11 +329,11 @@ Partial Public Class clsAuftragPosition
             If objRow Is Nothing Then
                 ' 01.12.2011. Nachtragskennzeichen durch Rechnungsnummer verdrängen???
                 Select Case AuftragStatus
-                    Case clsAuftragEnums.AuftragStatusArten.Lieferung
+                    Case evrovanProjektauftrag.TypAuftragStatus.StatusLieferschein
                         MyBase.SonstKey = Value
-                    Case clsAuftragEnums.AuftragStatusArten.Rechnung
+                    Case evrovanProjektauftrag.TypAuftragStatus.StatusAbschlagRechnung
                         MyBase.SonstKey = Value
-                    Case clsAuftragEnums.AuftragStatusArten.Gutschrift
+                    Case evrovanProjektauftrag.TypAuftragStatus.StatusGutschrift
                         MyBase.SonstKey = Value
                 End Select
                 PropertyChanged("SonstKey", False)
@@ -342,7 +342,7 @@ Partial Public Class clsAuftragPosition
                 ' unchanged, so nothing is written or passed on. Entry and offer states write no
                 ' column here.
                 Select Case AuftragStatus
-                    Case clsAuftragEnums.AuftragStatusArten.Lieferung
+                    Case evrovanProjektauftrag.TypAuftragStatus.StatusLieferschein
                         If objRow("LieferscheinNummer") <> Value Then
                             objRow("LieferscheinNummer") = Value
                             PropertyChanged("SonstKey", True)
@@ -361,7 +361,7 @@ Partial Public Class clsAuftragPosition
                                 Next
                             End If
                         End If
-                    Case clsAuftragEnums.AuftragStatusArten.Rechnung
+                    Case evrovanProjektauftrag.TypAuftragStatus.StatusAbschlagRechnung
                         If objRow("RechnungNummer") <> Value Then
 
 
@@ -386,7 +386,7 @@ Partial Public Class clsAuftragPosition
                                 Next
                             End If
                         End If
-                    Case clsAuftragEnums.AuftragStatusArten.Gutschrift
+                    Case evrovanProjektauftrag.TypAuftragStatus.StatusGutschrift
                         If objRow("GutschriftNummer") <> Value Then
                             objRow("GutschriftNummer") = Value
                             PropertyChanged("SonstKey", True)

@@ -646,7 +646,7 @@ Partial Public Class clsAuftragPosition
     Get
       ' Head and closing positions have no stored start of range. Their range always starts at the
       ' first position of the collection.
-      If Me.Zeilentyp = AuftragPositionsarten.Kopfposition OrElse Me.IsRechAbschlussPosition Then
+      If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Kopfposition OrElse Me.IsRechAbschlussPosition Then
         Return Me.ParentPositionCollection.Item(1).LfdZaehler
       Else
         If objRow Is Nothing Then
@@ -681,7 +681,7 @@ Partial Public Class clsAuftragPosition
     Get
       ' Reads the same VonLfdZaehler column as VonLfdZaehler. The fallback is decided by
       ' PosAusDataTableGelöscht instead of the null and detached checks.
-      If Me.Zeilentyp = AuftragPositionsarten.Kopfposition OrElse Me.IsRechAbschlussPosition Then
+      If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Kopfposition OrElse Me.IsRechAbschlussPosition Then
         Return Me.ParentPositionCollection.Item(1).LfdZaehler
       Else
         If Me.PosAusDataTableGelöscht() Then
@@ -705,7 +705,7 @@ Partial Public Class clsAuftragPosition
 
   Public Overrides Property BisLfdZaehler As Integer
     Get
-      If Me.Zeilentyp = AuftragPositionsarten.Kopfposition OrElse Me.IsRechAbschlussPosition Then
+      If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Kopfposition OrElse Me.IsRechAbschlussPosition Then
         Dim intZahl As Integer
 
         ' For head and closing positions, the range ends at the previous position. It ends at 0
@@ -740,7 +740,7 @@ Partial Public Class clsAuftragPosition
   End Property
   Public Overrides Property BisLfdZaehlerDirekt As Integer
     Get
-      If Me.Zeilentyp = AuftragPositionsarten.Kopfposition OrElse Me.IsRechAbschlussPosition Then
+      If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Kopfposition OrElse Me.IsRechAbschlussPosition Then
         ' Head and closing positions take the previous position's counter here as well.
         Return CType(Me.PrevPosition, clsAuftragPosition).LfdZaehler
       Else

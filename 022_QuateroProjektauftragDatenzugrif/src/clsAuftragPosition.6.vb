@@ -156,12 +156,12 @@ Partial Public Class clsAuftragPosition
 		Dim C As New Artikel.Suchen.Suche
 
 		With C
-			C.AufrufVonModul = Artikel.Daten.ArtikelSuchenStored.eAufrufModule.Kalkulation
+			C.AufrufVonModul = Artikel.Daten.ArtikelSuchenStored.eAufrufModule.Projekt
 			C.HKZ = HKZ
-			C.SuchIndex = Artikel.Daten.ArtikelSuche.SuchIndexe.ArtikelInHKZ_BestellNr
+			C.SuchIndex = Artikel.Daten.ArtikelSuche.SuchIndexe.cnstBestellNrSuche
 			.LangTextLesen = LangtextLesen
 			C.Suchbegriff = BestNr
-			C.Suchart = Artikel.Daten.ArtikelSuchenStored.enumSuchRichtung.Gleich
+			C.Suchart = Artikel.Daten.ArtikelSuchenStored.enumSuchRichtung.Exakt
 			C.PreisPerBeruecksichtigen = True
 			.StartSatzSuche(False)
 		End With
@@ -231,7 +231,7 @@ Partial Public Class clsAuftragPosition
         ' When a percentage surcharge is set but ZuschlagAufLohnMatBeides is still 0, that value
         ' is set to 3.
         If Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.AbschlagsRechnungGegenrechnung AndAlso
-            Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Standardposition AndAlso
+            Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Z_Pos AndAlso
             ProzentZuAbschlag <> 0 AndAlso ZuschlagAufLohnMatBeides = 0 Then
             ZuschlagAufLohnMatBeides = 3
         End If
@@ -251,13 +251,13 @@ Partial Public Class clsAuftragPosition
             Case evrovanProjektauftrag.TypAuftragStatus.StatusAngebot
                 Dim tA As New tblAuftrag_Positionen_AngebotTableAdapters.Auftrag_Positionen_AngebotTableAdapter
                 tA.DeletePosition(AuftragNr, LfdZaehler)
-            Case evrovanProjektauftrag.TypAuftragStatus.StatusAuftrag
+            Case evrovanProjektauftrag.TypAuftragStatus.StatusAuftragBestätigung
                 Dim tA As New tblAuftrag_PositionenTableAdapters.Auftrag_PositionenTableAdapter
                 tA.DeletePosition(AuftragNr, LfdZaehler)
             Case evrovanProjektauftrag.TypAuftragStatus.StatusLieferschein
                 Dim tA As New tblAuftrag_Positionen_LieferscheineTableAdapters.Auftrag_Positionen_LieferscheineTableAdapter
                 tA.DeletePosition(AuftragNr, LfdZaehler, SonstKey)
-            Case evrovanProjektauftrag.TypAuftragStatus.StatusRechnung
+            Case evrovanProjektauftrag.TypAuftragStatus.StatusAbschlagRechnung
                 Dim tA As New tblAuftrag_Positionen_RechnungenTableAdapters.Auftrag_Positionen_RechnungenTableAdapter
                 tA.DeletePosition(AuftragNr, LfdZaehler, SonstKey)
             Case evrovanProjektauftrag.TypAuftragStatus.StatusGutschrift
@@ -349,7 +349,7 @@ Partial Public Class clsAuftragPosition
                     Return PaketEP
                 ElseIf IsHierarchiestufe Then
                     Return 0
-                ElseIf Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Standardposition Then
+                ElseIf Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Pos Then
                     If AktAnzeigeMenge <> 0 Then
                         Return UtilDouble.SetNachkomma(DruckEP / AktAnzeigeMenge, 4)
                     Else

@@ -183,7 +183,7 @@ Partial Public Class clsAuftragPosition
         MyBase.PositionPrüfen()
         ' A heating-label line checks the order's equipment data, while other lines check
         ' their own label data.
-        If Zeilentyp = AuftragPositionsarten.Heizungslabel Then
+        If Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Heizungslabel Then
             If Not Me.Projektauftrag.Heatinglabel.AuswahlOK Then Warnungen.Add(New clsPositionFehlerWarnung("Anlagedaten für Heizungslabel nicht komplett", Me))
         ElseIf HeatinglabelMoeglich AndAlso Heatinglabel.DatenNichtKomplett Then
             Warnungen.Add(New clsPositionFehlerWarnung(Heatinglabel.Fehlertext, Me))
@@ -218,7 +218,7 @@ Partial Public Class clsAuftragPosition
         End Get
     End Property
 
-    Public ReadOnly Property STLBBau As clsAuftrag_STLBBauEntity
+    Public Property STLBBau As clsAuftrag_STLBBauEntity
         Get
             ' Loaded lazily, and only when there is no row or the row is valid. It stays
             ' Nothing if the collection is not a clsPositionCollection.
@@ -241,6 +241,10 @@ Partial Public Class clsAuftragPosition
             End If
             Return objSTLBBau
         End Get
+        Set(value As clsAuftrag_STLBBauEntity)
+            ' Nothing drops the cached entity, so the next read looks the row up again.
+            objSTLBBau = value
+        End Set
     End Property
 
     Public Sub SaveChangesSTLBBau()

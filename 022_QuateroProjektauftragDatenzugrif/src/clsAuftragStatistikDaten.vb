@@ -586,7 +586,7 @@ Public Class clsAuftragStatistikDaten
 
             ' The current order status is read once per row. Replace doubles single quotes so that
             ' an order number containing a quote stays inside the SQL literal.
-            AktStatus = UtilInt.NZ(DLookUp("Status", "Auftrag", "AuftragNr='" & Replace(rs("AuftragNr").ToString, "'", "''") & "'"))
+            AktStatus = UtilInt.NZ(SqlConnect.DLookUp("Status", "Auftrag", "AuftragNr='" & Replace(rs("AuftragNr").ToString, "'", "''") & "'"))
 
             ' Only the first status seen for an order is stored, because adding an existing key to
             ' a Collection raises an error that would skip the row.

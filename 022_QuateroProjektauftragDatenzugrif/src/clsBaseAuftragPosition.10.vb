@@ -646,14 +646,14 @@ Partial Public MustInherit Class clsBaseAuftragPosition
     End Sub
 
 
-    Public Function HierarchieHöher(ByVal HöherAls As clsBaseAuftragPosition)
+    Public Overloads Function HierarchieHöher(ByVal HöherAls As clsBaseAuftragPosition)
         ' Compares only the Zeilentyp of both positions, and the argument must not be Nothing.
         Return evrovanProjektauftrag.HierarchieHöher(Zeilentyp, HöherAls.Zeilentyp)
     End Function
-    Public Function HierarchieHöherGleich(ByVal HöherAls As clsBaseAuftragPosition)
+    Public Overloads Function HierarchieHöherGleich(ByVal HöherAls As clsBaseAuftragPosition)
         Return evrovanProjektauftrag.HierarchieHöherGleich(Zeilentyp, HöherAls.Zeilentyp)
     End Function
-    Public Function HierarchieKleiner(ByVal KleinerAls As clsBaseAuftragPosition)
+    Public Overloads Function HierarchieKleiner(ByVal KleinerAls As clsBaseAuftragPosition)
         Return evrovanProjektauftrag.HierarchieKleiner(Zeilentyp, KleinerAls.Zeilentyp)
     End Function
     Public Function HierarchieKleinerGleich(ByVal KleinerAls As clsBaseAuftragPosition)
@@ -674,7 +674,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
             ElseIf Projektauftrag.GetInterneBestellnummern.IsBestellNummer_Zwischensumme(BestellNummer) Then
                 Return evrovanProjektauftrag.AuftragPositionsarten.ZWISCHENSUMME_MAT
             Else
-                Return evrovanProjektauftrag.AuftragPositionsarten.UNDEFINIERT
+                Return evrovanProjektauftrag.AuftragPositionsarten.None
             End If
         Else
             Return Zeilentyp

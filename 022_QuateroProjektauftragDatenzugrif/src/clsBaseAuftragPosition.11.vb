@@ -25,7 +25,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
     Public Overrides Property Zeilentyp() As Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten
         Get
             If ValidRow() AndAlso PosAusDataTableGelöscht() = False Then
-                Zeilentyp = NZ(objRow("ZeilenTyp"))
+                Zeilentyp = UtilInt.NZ(objRow("ZeilenTyp"))
             Else
                 Return intZeilentyp
             End If
@@ -43,15 +43,15 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                     AndAlso ParentPositionCollection.Projektauftrag.GAEB_Modus_Bieter_Bearbeitung _
                     AndAlso NACHTRKZ = "" Then
                     Select Case value
-                        Case AuftragPositionsarten.Zwischensumme
+                        Case evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme
                             'nix
-                        Case AuftragPositionsarten.ArbeitszeitPosition,
-                                AuftragPositionsarten.Fremdleistung,
-                                AuftragPositionsarten.Standard
-                            If Not (Zeilentyp = AuftragPositionsarten.Standard _
-                                OrElse Zeilentyp = AuftragPositionsarten.Seitenumbruch _
-                                OrElse Zeilentyp = AuftragPositionsarten.Fremdleistung _
-                                OrElse Zeilentyp = AuftragPositionsarten.ArbeitszeitPosition) Then
+                        Case evrovanProjektauftrag.AuftragPositionsarten.ArbeitszeitPosition,
+                                evrovanProjektauftrag.AuftragPositionsarten.Z_Fremdleistung,
+                                evrovanProjektauftrag.AuftragPositionsarten.Z_Pos
+                            If Not (Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Pos _
+                                OrElse Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Seitenvorschub _
+                                OrElse Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Fremdleistung _
+                                OrElse Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.ArbeitszeitPosition) Then
                                 Return
                             End If
                         Case Else
@@ -60,7 +60,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                 End If
                 ' DruckEP is read while the type is still SummeZuschlag. The printed price of
                 ' the surcharge becomes the fixed unit price of the new standard position.
-                If Zeilentyp = AuftragPositionsarten.SummeZuschlag AndAlso value = AuftragPositionsarten.Standard Then
+                If Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme AndAlso value = evrovanProjektauftrag.AuftragPositionsarten.Z_Pos Then
                     MultiDirekt = 1
                     EPDirekt = DruckEP
                 End If
@@ -69,10 +69,10 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                 Else
                     objRow("ZeilenTyp") = value
                 End If
-                If Zeilentyp = AuftragPositionsarten.Zuschlag Then
+                If Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag Then
                     MultiDirekt = 1
                 End If
-                If Zeilentyp = AuftragPositionsarten.SummeZuschlag Then
+                If Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme Then
                     MultiDirekt = 1
                 End If
                 ' Every type change resets the surcharge base to both wages and material.
@@ -87,7 +87,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                 TmpFormatZahl = FormatID(Zeilentyp, Kennung)
                 PropertyChanged("Zeilentyp", True)
                 PropertyChanged("ZeilentypInteger")
-                If Zeilentyp = AuftragPositionsarten.Zuschlag OrElse Zeilentyp = AuftragPositionsarten.SummeZuschlag Then
+                If Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag OrElse Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme Then
                     UpdateZuschlagSummeKurztext()
                     PropertyChanged("VonPositionCollection")
                     PropertyChanged("BisPositionCollection")
@@ -96,16 +96,16 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                     Einheit = "%"
                     ZuschlagAufNormal = True
                     ZuschlagNormAltEvtlKennung = 0
-                ElseIf Zeilentyp = AuftragPositionsarten.Seitenumbruch Then
+                ElseIf Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Seitenvorschub Then
                     Multi = 1
                     ProzentZuAbschlag = 0
                     Einheit = ""
-                ElseIf Zeilentyp = AuftragPositionsarten.ArbeitszeitPosition Then
+                ElseIf Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.ArbeitszeitPosition Then
                     Multi = 1
                     If Einheit = "" AndAlso Not (Projektauftrag Is Nothing) Then
                         Einheit = Projektauftrag.DruckStandardtexte.MengeneinheitStundenlohn
                     End If
-                ElseIf Zeilentyp = AuftragPositionsarten.ArbeitswertPosition Then
+                ElseIf Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Arbeitswert Then
                     Multi = 1
                     LohnMinutenDirekt = 0
                     If Einheit = "" AndAlso Not (Projektauftrag Is Nothing) Then
@@ -160,7 +160,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                 ' value before the OR. This keeps members from reading as package starts. It
                 ' relies on that bit being set on the start.
                 KennungAuchGeerbt = KennungAuchGeerbt _
-                                    Or DirectCast(PaketAnfang, clsBaseAuftragPosition).Kennung - AuftragsKennung.Innenpreis_BP
+                                    Or DirectCast(PaketAnfang, clsBaseAuftragPosition).Kennung - evrovanProjektauftrag.S_B
             End If
             If ParentPos IsNot Nothing Then
                 KennungAuchGeerbt = KennungAuchGeerbt Or ParentPos.KennungAuchGeerbt
@@ -176,7 +176,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
     Public Overrides Property Kennung() As Integer
         Get
             If ValidRow AndAlso PosAusDataTableGelöscht() = False Then
-                Return NZ(objRow("Kennung"))
+                Return UtilInt.NZ(objRow("Kennung"))
             Else
                 Return intKennung
             End If
@@ -198,10 +198,10 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                     ' fixed-price and no-charge bits can be added onto the current value, and
                     ' every other bit stays as it was. Neither bit can be removed here.
                     If AB_Pos_F(value) Then
-                        oldval = oldval Or AuftragsKennung.Fixpreis
+                        oldval = oldval Or evrovanProjektauftrag.S_F
                     End If
                     If AB_OhneBerechnung(value) Then
-                        oldval = oldval Or AuftragsKennung.Schalterpreis
+                        oldval = oldval Or evrovanProjektauftrag.S_K
                     End If
                     value = oldval
                 End If
@@ -264,7 +264,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                     ParentPositionCollection.PositionenImHintergrundPruefen()
                 ElseIf PaketEnd_war Then
                     If Not PrevPosition Is Nothing Then
-                        IsPaketPos = PrevPosition.IsPaketPos
+                        IsPaketPos = CType(PrevPosition, clsBaseAuftragPosition).IsPaketPos
                     End If
                     cur = NextPosition
                     While cur IsNot Nothing
@@ -426,12 +426,12 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         End Get
         Set(ByVal value As Boolean)
             If value Then
-                Kennung = Kennung Or AuftragsKennung.Alternativ
+                Kennung = Kennung Or evrovanProjektauftrag.S_A
             Else
                 ' The bit is subtracted only when it is set. Subtracting an absent bit would
                 ' alter other marks.
                 If Alternativ Then
-                    Kennung = Kennung - AuftragsKennung.Alternativ
+                    Kennung = Kennung - evrovanProjektauftrag.S_A
                 End If
             End If
             MyBase.Alternativ = value
@@ -444,10 +444,10 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         End Get
         Set(ByVal value As Boolean)
             If value Then
-                Kennung = Kennung Or AuftragsKennung.Eventual
+                Kennung = Kennung Or evrovanProjektauftrag.S_V
             Else
                 If Eventual Then
-                    Kennung = Kennung - AuftragsKennung.Eventual
+                    Kennung = Kennung - evrovanProjektauftrag.S_V
                 End If
             End If
             MyBase.Eventual = value
@@ -460,10 +460,10 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         End Get
         Set(ByVal value As Boolean)
             If value Then
-                Kennung = Kennung Or AuftragsKennung.Ignorieren
+                Kennung = Kennung Or evrovanProjektauftrag.S_I
             Else
                 If Ignorieren Then
-                    Kennung = Kennung - AuftragsKennung.Ignorieren
+                    Kennung = Kennung - evrovanProjektauftrag.S_I
                 End If
             End If
             MyBase.Ignorieren = value
@@ -484,10 +484,10 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         End Get
         Set(ByVal value As Boolean)
             If value Then
-                Kennung = Kennung Or AuftragsKennung.Fixpreis
+                Kennung = Kennung Or evrovanProjektauftrag.S_F
             Else
                 If AB_Pos_F(Kennung) Then
-                    Kennung = Kennung - AuftragsKennung.Fixpreis
+                    Kennung = Kennung - evrovanProjektauftrag.S_F
                 End If
             End If
             PropertyChanged("Fixpreis", False)
@@ -500,10 +500,10 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         End Get
         Set(ByVal value As Boolean)
             If value Then
-                Kennung = Kennung Or AuftragsKennung.Schalterpreis
+                Kennung = Kennung Or evrovanProjektauftrag.S_K
             Else
                 If OhneBerechnung Then
-                    Kennung = Kennung - AuftragsKennung.Schalterpreis
+                    Kennung = Kennung - evrovanProjektauftrag.S_K
                 End If
             End If
             PropertyChanged("OhneBerechnung", False)
@@ -515,10 +515,10 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         End Get
         Set(ByVal value As Boolean)
             If value Then
-                Kennung = Kennung Or AuftragsKennung.PauschalArtikel
+                Kennung = Kennung Or evrovanProjektauftrag.S_P
             Else
                 If Pauschal Then
-                    Kennung = Kennung - AuftragsKennung.PauschalArtikel
+                    Kennung = Kennung - evrovanProjektauftrag.S_P
                 End If
             End If
             PropertyChanged("Pauschal", False)
@@ -591,9 +591,9 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         End Get
         Set(value As Boolean)
             If value Then
-                Kennung = Kennung Or AuftragsKennung.PauschalArtikel
+                Kennung = Kennung Or evrovanProjektauftrag.S_P
             ElseIf AB_IsPauschalArtikel(Kennung) Then
-                Kennung = Kennung - AuftragsKennung.PauschalArtikel
+                Kennung = Kennung - evrovanProjektauftrag.S_P
             End If
             PropertyChanged("IsPauschalPosition", False)
         End Set
@@ -605,10 +605,10 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         End Get
         Set(ByVal value As Boolean)
             If value Then
-                Kennung = Kennung Or AuftragsKennung.Innenpreis
+                Kennung = Kennung Or evrovanProjektauftrag.S_E
             Else
                 If IsPaketEnde Then
-                    Kennung = Kennung - AuftragsKennung.Innenpreis
+                    Kennung = Kennung - evrovanProjektauftrag.S_E
                 End If
             End If
             PropertyChanged("IsPaketEnde", False)
@@ -620,10 +620,10 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         End Get
         Set(ByVal value As Boolean)
             If value Then
-                Kennung = Kennung Or AuftragsKennung.Innenpreis_BP
+                Kennung = Kennung Or evrovanProjektauftrag.S_B
             Else
                 If IsPaketAnfang Then
-                    Kennung = Kennung - AuftragsKennung.Innenpreis_BP
+                    Kennung = Kennung - evrovanProjektauftrag.S_B
                 End If
             End If
             PropertyChanged("IsPaketAnfang", False)
@@ -736,8 +736,8 @@ Partial Public MustInherit Class clsBaseAuftragPosition
             ' Quantity is read-only for subtotals and surcharges, and without an editable
             ' collection. In a bidder offer it is also read-only unless the quantity is marked
             ' free or the position is an amendment.
-            If Not (Zeilentyp <> AuftragPositionsarten.Zwischensumme _
-            AndAlso Zeilentyp <> AuftragPositionsarten.Zuschlag) Then
+            If Not (Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme _
+            AndAlso Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag) Then
                 Return True
             ElseIf ParentPositionCollection Is Nothing OrElse ParentPositionCollection.AllowEdit = False Then
                 Return True
@@ -810,9 +810,9 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                     ' KalkManuellNichtOk is clear and EP * Multi is not zero. Every other case
                     ' returns True.
                     If Not KalkIstOK _
-                    AndAlso (Zeilentyp = AuftragPositionsarten.Standard _
-                             OrElse Zeilentyp = AuftragPositionsarten.ArbeitszeitPosition _
-                             OrElse Zeilentyp = AuftragPositionsarten.Fremdleistung) _
+                    AndAlso (Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Pos _
+                             OrElse Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.ArbeitszeitPosition _
+                             OrElse Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Fremdleistung) _
                     AndAlso Menge + MengeAufmass > 0 Then
                         Return (KalkManuellNichtOk And 1) = 0 AndAlso EP * Multi <> 0
                     End If
@@ -932,11 +932,11 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         ' A position has no price when it is a subtotal, a summed surcharge (by its
         ' calculation type), an empty line, a basic-info line, a main heading, or above
         ' hierarchy level 0.
-        Return Not (Zeilentyp <> AuftragPositionsarten.Zwischensumme _
-                              AndAlso ZeilentypKalkulation() <> AuftragPositionsarten.SummeZuschlag _
-                              AndAlso Zeilentyp <> AuftragPositionsarten.LeerPos _
-                              AndAlso Zeilentyp <> AuftragPositionsarten.Grundinfo _
-                              AndAlso Zeilentyp <> AuftragPositionsarten.HauptAnfang) _
+        Return Not (Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme _
+                              AndAlso ZeilentypKalkulation() <> evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme _
+                              AndAlso Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Z_Leerzeilen _
+                              AndAlso Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Grundinfo _
+                              AndAlso Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.HauptAnfang) _
                               OrElse HierarchieHöher(0)
     End Function
     Public Overrides Function IsPositionMitPreis() As Boolean
@@ -949,8 +949,8 @@ Partial Public MustInherit Class clsBaseAuftragPosition
             ' surcharges and anything above hierarchy level 0.
             Return Not (Not IsPositionMitPreis() _
                         AndAlso Not IsPaketAnfang _
-                        AndAlso Zeilentyp <> AuftragPositionsarten.Zwischensumme _
-                        AndAlso Zeilentyp <> AuftragPositionsarten.SummeZuschlag) _
+                        AndAlso Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme _
+                        AndAlso Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme) _
                     OrElse HierarchieHöher(0)
         End Get
     End Property

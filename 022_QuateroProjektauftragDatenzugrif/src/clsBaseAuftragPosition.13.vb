@@ -213,9 +213,8 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 
     Public Overridable ReadOnly Property BestellwesenDetailInfos() As List(Of clsBestellwesenInfoRow)
         Get
-            ' Each read builds a new list, and the number comparison ignores case under Option
-            ' Compare Text.
-            Return ParentPositionCollection.BestellwesenDaten.Where(Function(b) Me.BestellNummer = b.Bestellnummer).Select(Function(b) b).ToList
+            ' Each read builds a new list of the ordering rows joined to this position's counter.
+            Return ParentPositionCollection.BestellwesenDaten.Where(Function(b) Me.LfdZaehler = b.LfdZaehler).Select(Function(b) b).ToList
         End Get
     End Property
 
@@ -337,7 +336,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
             End If
         End Get
         Set(ByVal value As Double?)
-            dblStundenAnzahl = NZ(value)
+            dblStundenAnzahl = UtilDouble.NZ(value)
             PropertyChanged("StundenAnzahl")
         End Set
     End Property
@@ -385,7 +384,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                 ElseIf objRow Is Nothing Then
                     Return dblGemeinkosten
                 Else
-                    Return NZ(objRow.Item("Gemeinkosten"), 0.0)
+                    Return UtilDouble.NZ(objRow.Item("Gemeinkosten"), 0.0)
                 End If
             End If
         End Get
@@ -424,7 +423,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                 ElseIf objRow Is Nothing Then
                     Return dblLohngebKosten
                 Else
-                    Return NZ(objRow.Item("LohngebKosten"), 0.0)
+                    Return UtilDouble.NZ(objRow.Item("LohngebKosten"), 0.0)
                 End If
             End If
         End Get
@@ -449,7 +448,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 
     Public Property AnzahlArbeitswerte() As Double
         Get
-            If Zeilentyp = AuftragPositionsarten.Tätigkeit AndAlso Projektauftrag IsNot Nothing Then
+            If Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Tätigkeit AndAlso Projektauftrag IsNot Nothing Then
                 If Projektauftrag.MinutenProArbeitswert > 0 Then
                     ' Example: 90 labour minutes at 15 minutes per work value give 6. Only
                     ' activity lines with a positive MinutenProArbeitswert have work values; all
@@ -463,7 +462,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
             End If
         End Get
         Set(ByVal value As Double)
-            If Zeilentyp = AuftragPositionsarten.Tätigkeit AndAlso Projektauftrag IsNot Nothing Then
+            If Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Tätigkeit AndAlso Projektauftrag IsNot Nothing Then
                 If Projektauftrag.MinutenProArbeitswert > 0 Then
                     ' Setting 6 at 15 minutes per work value stores 90 minutes through the
                     ' Lohnminuten setter, including its split into own and external minutes. On
@@ -491,7 +490,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                 ElseIf objRow Is Nothing Then
                     Return MyBase.PreisProLohnMinute
                 Else
-                    Return NZ(objRow.Item("PreisProLohnMinute"), 0.0)
+                    Return UtilDouble.NZ(objRow.Item("PreisProLohnMinute"), 0.0)
                 End If
             End If
         End Get
@@ -505,7 +504,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                     ' becomes 0.123457. A value written to the cache is not rounded.
                     MyBase.PreisProLohnMinute = Math.Round(value, 6)
                 Else
-                    objRow.Item("PreisProLohnMinute") = Math.Round(NZ(value, 0.0), 6)
+                    objRow.Item("PreisProLohnMinute") = Math.Round(UtilDouble.NZ(value, 0.0), 6)
                 End If
                 ' A changed price resets Gemeinkosten and LohngebKosten to the order defaults and
                 ' AuslösungProStd to 0. Any caller that wants other rates must assign them after
@@ -681,7 +680,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                 ElseIf objRow Is Nothing Then
                     Return dblLohnminuten
                 Else
-                    Return NZ(objRow.Item("LohnMinuten"), 0.0)
+                    Return UtilDouble.NZ(objRow.Item("LohnMinuten"), 0.0)
                 End If
             End If
         End Get
@@ -794,7 +793,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                 If objKalkDatenCache IsNot Nothing Then
                     Return objKalkDatenCache.LohnminutenEigen
                 Else
-                    Return NZ(objRow.Item("LohnMinutenEigen"), 0.0)
+                    Return UtilDouble.NZ(objRow.Item("LohnMinutenEigen"), 0.0)
                 End If
             End If
         End Get
@@ -864,7 +863,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                 If IsHierarchiestufe OrElse objRow Is Nothing Then
                     Return dblLohnMinutenFremd
                 Else
-                    Return NZ(objRow.Item("LohnMinutenFremd"), 0.0)
+                    Return UtilDouble.NZ(objRow.Item("LohnMinutenFremd"), 0.0)
                 End If
             End If
         End Get
@@ -978,7 +977,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
             ' times price is not above 0. Example: quantity 5, 10 minutes and price 0 give False.
             ' Every other case returns True.
             If ParentPositionCollection IsNot Nothing AndAlso ParentPositionCollection.AllowEdit Then
-                If Not KalkIstOK AndAlso (Zeilentyp = AuftragPositionsarten.Material OrElse Zeilentyp = AuftragPositionsarten.Verbrauch) Then
+                If Not KalkIstOK AndAlso (Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Material OrElse Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Verbrauch) Then
                     If Menge + MengeAufmass > 0 Then
                         'Minuteneingabe ist nur erforderlich, wenn Lieferung kommt
                         Return (KalkManuellNichtOk And 2) = 0 AndAlso Lohnminuten * PreisProLohnMinute > 0
@@ -1229,7 +1228,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         Get
             ' On an overall calculation line, text 1 always reads as the fixed label, whatever was
             ' stored. The setter still stores the given value.
-            If Nr = 1 AndAlso Zeilentyp = AuftragPositionsarten.GesamtKalkulation Then
+            If Nr = 1 AndAlso Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.GesamtKalkulation Then
                 Return "Gesamtkalkulation"
             Else
                 ' An unset entry reads as an empty string. Kurz1 to Kurz9 use indexes 1 to 9.

@@ -136,9 +136,9 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         Dim objTab As tblHaendler.HändlerDataTable
 
         With objSuche
-            .AufrufVonModul = Artikel.Daten.ArtikelSuchenStored.eAufrufModule.ProjektauftragPos
+            .AufrufVonModul = Artikel.Daten.ArtikelSuchenStored.eAufrufModule.Projekt
             .HKZ = HKZ
-            .SuchIndex = Artikel.Daten.ArtikelSuche.SuchIndexe.BestellnummerFileX
+            .SuchIndex = Artikel.Daten.ArtikelSuche.SuchIndexe.cnstBestellNrSuche
             .LangTextLesen = True
             .RohstoffeLesen = True
             .MitKupfer = False
@@ -184,9 +184,9 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         Dim objSuche As New Artikel.Suchen.Suche        'Instanz einer Artikelsuche
 
         With objSuche
-            .AufrufVonModul = Artikel.Daten.ArtikelSuchenStored.eAufrufModule.ProjektauftragPos
+            .AufrufVonModul = Artikel.Daten.ArtikelSuchenStored.eAufrufModule.Projekt
             .HKZ = HKZ
-            .SuchIndex = Artikel.Daten.ArtikelSuche.SuchIndexe.BestellnummerFileX
+            .SuchIndex = Artikel.Daten.ArtikelSuche.SuchIndexe.cnstBestellNrSuche
             .LangTextLesen = True
             .RohstoffeLesen = True
             .MitKupfer = False
@@ -259,7 +259,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                     Try
                         ' Standard positions are always stored with Multi = 1, and a null
                         ' Multi is also set to 1.
-                        If Me.Zeilentyp = Global.Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.StandardPos AndAlso Me.Multi <> 1 Then Me.MultiDirekt = 1
+                        If Me.Zeilentyp = Global.Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Pos AndAlso Me.Multi <> 1 Then Me.MultiDirekt = 1
                         If IsDBNull(objRow("Multi")) Then Me.MultiDirekt = 1
                         If Me.Zeilentyp = Global.Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.KopfTextZuschlagPos AndAlso UtilInt.NZ(objRow("ZuschlagAufLohnMatBeides"), 0) = 0 Then
                             'Für neue Zuschlagszeilen -> Preisbestimmung für L+M

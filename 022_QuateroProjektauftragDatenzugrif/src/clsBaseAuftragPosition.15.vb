@@ -32,7 +32,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                 ' Gives Nothing without a parent collection, with an empty table, or on any
                 ' exception.
                 If ParentPositionCollection IsNot Nothing AndAlso ParentPositionCollection.DTRegieVerrechnungen.Count > 0 Then
-                    Dim aFiltrat = (From aDataRow As tblKleinteil_Projekt_Verrechnung.Kleinteil_Projekt_VerrechnungRow In CType(ParentPositionCollection.DTRegieVerrechnungen, tblKleinteil_Projekt_Verrechnung).Rows
+                    Dim aFiltrat = (From aDataRow As tblKleinteil_Projekt_Verrechnung.Kleinteil_Projekt_VerrechnungRow In CType(ParentPositionCollection.DTRegieVerrechnungen, tblKleinteil_Projekt_Verrechnung.Kleinteil_Projekt_VerrechnungDataTable).Rows
                                     Where aDataRow.RowState <> DataRowState.Deleted AndAlso aDataRow.RowState <> DataRowState.Detached AndAlso
                                       aDataRow.AuftragStatus = AuftragStatusFürUnterpos AndAlso
                                       aDataRow.SonstKey = SonstKey AndAlso
@@ -82,25 +82,25 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         End If
         Select Case QuellTyp
 
-            Case AuftragPositionsarten.Agile
+            Case evrovanProjektauftrag.AuftragPositionsarten.Z_Arbeitswert
 
                 Select Case Zieltyp
-                    Case AuftragPositionsarten.LohnMinDirekt
+                    Case evrovanProjektauftrag.AuftragPositionsarten.LohnMinDirekt
                         ' Example: 3 work units at 10 minutes per unit give 30 direct labour
                         ' minutes, and the quantity becomes 1.
                         LohnMinutenDirekt = Me.Menge * Me.Projektauftrag.MinutenProArbeitswert
                         Menge = 1.0R
-                    Case AuftragPositionsarten.Minuten
+                    Case evrovanProjektauftrag.AuftragPositionsarten.Minuten
                         ' Example: 3 work units at 10 minutes per unit give a quantity of 0.5.
                         Menge = Me.Menge * Me.Projektauftrag.MinutenProArbeitswert / 60
 
                 End Select
 
 
-            Case AuftragPositionsarten.LohnMinDirekt
+            Case evrovanProjektauftrag.AuftragPositionsarten.LohnMinDirekt
 
                 Select Case Zieltyp
-                    Case AuftragPositionsarten.Agile
+                    Case evrovanProjektauftrag.AuftragPositionsarten.Z_Arbeitswert
 
                         ' Without labour minutes the line keeps its type values as they are.
                         If Me.Lohnminuten > 0 Then
@@ -112,10 +112,10 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 
                 End Select
 
-            Case AuftragPositionsarten.Minuten
+            Case evrovanProjektauftrag.AuftragPositionsarten.Minuten
 
                 Select Case Zieltyp
-                    Case AuftragPositionsarten.Agile
+                    Case evrovanProjektauftrag.AuftragPositionsarten.Z_Arbeitswert
 
                         Me.Menge = Me.Menge * 60 / Me.Projektauftrag.MinutenProArbeitswert
 
@@ -137,6 +137,8 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         VerkaufAendernEKAendern = 2
 
         MultiAendernVkGleich = 3
+        PreisProMinAendernAnzahlLohnminGleich = 4
+        AnzahlLohnminAendernPreisProMinGleich = 5
     End Enum
 
     Public Enum TypPositionVerkaufAenderung
@@ -144,7 +146,8 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         VerkaufAendernEKAendern = 2
 
         MultiAendernVkGleich = 3
-
+        PreisProMinAendernAnzahlLohnminGleich = 4
+        AnzahlLohnminAendernPreisProMinGleich = 5
     End Enum
 
 End Class

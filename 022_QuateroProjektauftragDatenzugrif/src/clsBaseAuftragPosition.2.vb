@@ -104,7 +104,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 
     Public Overridable ReadOnly Property HeatinglabelMoeglich As Boolean
         Get
-            If Zeilentyp = AuftragPositionsarten.Normal Then
+            If Zeilentyp = AuftragPositionsarten.Z_Pos Then
                 Return True
             Else
                 Return False
@@ -199,7 +199,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                     ElseIf NACHTRKZ.Trim() = "" Then
                         ' In GAEB bidder editing, original positions (empty NACHTRKZ) keep their
                         ' quantity unless GAEB_FrMenge is set or the row is a surcharge.
-                        Return Projektauftrag.GAEB_Modus_Bieter_Bearbeitung AndAlso Not GAEB_FrMenge AndAlso Not (Zeilentyp = AuftragPositionsarten.Zuschlag)
+                        Return Projektauftrag.GAEB_Modus_Bieter_Bearbeitung AndAlso Not GAEB_FrMenge AndAlso Not (Zeilentyp = AuftragPositionsarten.Z_Zuschlag)
                     Else
                         Return False
                     End If
@@ -246,7 +246,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
     Public ReadOnly Property EPReadOnly As Boolean
         Get
             ' Sum rows are always read-only, even where editing is allowed.
-            Return Not (ParentPositionCollection.BearbeitenErlaubt() AndAlso Not AnAufmassAppUebertragen AndAlso Zeilentyp <> AuftragPositionsarten.Text AndAlso Zeilentyp <> AuftragPositionsarten.Gruppe AndAlso Zeilentyp <> AuftragPositionsarten.Zuschlag) OrElse Zeilentyp = AuftragPositionsarten.Summe
+            Return Not (ParentPositionCollection.BearbeitenErlaubt() AndAlso Not AnAufmassAppUebertragen AndAlso Zeilentyp <> AuftragPositionsarten.Z_Textbaustein AndAlso Zeilentyp <> AuftragPositionsarten.Gruppe AndAlso Zeilentyp <> AuftragPositionsarten.Z_Zuschlag) OrElse Zeilentyp = AuftragPositionsarten.Z_ZwischenSumme
         End Get
     End Property
 
@@ -254,25 +254,25 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         Get
             ' Hierarchy levels are always read-only here, and so are positions that were sent to
             ' the survey app.
-            Return Not (ParentPositionCollection.BearbeitenErlaubt() AndAlso Not AnAufmassAppUebertragen AndAlso Zeilentyp <> AuftragPositionsarten.Text AndAlso Zeilentyp <> 130 AndAlso Zeilentyp <> AuftragPositionsarten.Zuschlag AndAlso Zeilentyp <> AuftragPositionsarten.Stundenlohn) OrElse IsHierarchiestufe
+            Return Not (ParentPositionCollection.BearbeitenErlaubt() AndAlso Not AnAufmassAppUebertragen AndAlso Zeilentyp <> AuftragPositionsarten.Z_Textbaustein AndAlso Zeilentyp <> 130 AndAlso Zeilentyp <> AuftragPositionsarten.Z_Zuschlag AndAlso Zeilentyp <> AuftragPositionsarten.Z_StundenLohn) OrElse IsHierarchiestufe
         End Get
     End Property
 
     Public ReadOnly Property ProzentZuAbschlagReadOnly As Boolean
         Get
-            Return Not (ParentPositionCollection.BearbeitenErlaubt() AndAlso Not AnAufmassAppUebertragen AndAlso Zeilentyp <> AuftragPositionsarten.Text AndAlso Zeilentyp <> 130 AndAlso Zeilentyp <> AuftragPositionsarten.Zuschlag) OrElse IsHierarchiestufe
+            Return Not (ParentPositionCollection.BearbeitenErlaubt() AndAlso Not AnAufmassAppUebertragen AndAlso Zeilentyp <> AuftragPositionsarten.Z_Textbaustein AndAlso Zeilentyp <> 130 AndAlso Zeilentyp <> AuftragPositionsarten.Z_Zuschlag) OrElse IsHierarchiestufe
         End Get
     End Property
 
     Public ReadOnly Property VerkaufReadOnly As Boolean
         Get
-            Return Not (ParentPositionCollection.BearbeitenErlaubt() AndAlso Not AnAufmassAppUebertragen AndAlso Zeilentyp <> AuftragPositionsarten.Text AndAlso Zeilentyp <> AuftragPositionsarten.Zuschlag) OrElse IsHierarchiestufe
+            Return Not (ParentPositionCollection.BearbeitenErlaubt() AndAlso Not AnAufmassAppUebertragen AndAlso Zeilentyp <> AuftragPositionsarten.Z_Textbaustein AndAlso Zeilentyp <> AuftragPositionsarten.Z_Zuschlag) OrElse IsHierarchiestufe
         End Get
     End Property
 
     Public ReadOnly Property LohnwerteReadOnly As Boolean
         Get
-            Return Not (ParentPositionCollection.BearbeitenErlaubt() AndAlso Not AnAufmassAppUebertragen AndAlso Zeilentyp <> AuftragPositionsarten.Text AndAlso Zeilentyp <> 130 AndAlso Zeilentyp <> AuftragPositionsarten.Text AndAlso Zeilentyp <> AuftragPositionsarten.Zuschlag) OrElse IsHierarchiestufe
+            Return Not (ParentPositionCollection.BearbeitenErlaubt() AndAlso Not AnAufmassAppUebertragen AndAlso Zeilentyp <> AuftragPositionsarten.Z_Textbaustein AndAlso Zeilentyp <> 130 AndAlso Zeilentyp <> AuftragPositionsarten.Z_Textbaustein AndAlso Zeilentyp <> AuftragPositionsarten.Z_Zuschlag) OrElse IsHierarchiestufe
         End Get
     End Property
 
@@ -437,7 +437,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                     End If
                     ' The quantity of an hourly-wage row is scaled even when the factor is 1. The
                     ' price output is then recomputed anyway.
-                    If AktPos.Zeilentyp = AuftragPositionsarten.Stundenlohn Then
+                    If AktPos.Zeilentyp = AuftragPositionsarten.Z_StundenLohn Then
                         AktPos.AktAnzeigeMenge = evrovanProjektauftrag.SetNachkomma(AktPos.AktAnzeigeMenge * FaktorStunden, 2)
                         Geaendert = True
                     End If

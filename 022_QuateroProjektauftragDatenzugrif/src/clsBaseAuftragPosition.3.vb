@@ -570,7 +570,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         ' Unknown codes leave Zeilentyp unchanged. TP maps to a normal position like AP.
         Select Case RP.Kennziffer
             Case "AP"
-                Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Normalposition
+                Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Pos
             Case "LP"
                 Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Lohnposition
             Case "LZ"
@@ -584,9 +584,9 @@ Partial Public MustInherit Class clsBaseAuftragPosition
             Case "SV"
                 Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.SonderVerkaufZeile
             Case "TP"
-                Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Normalposition
+                Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Pos
             Case "TR"
-                Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.AuftragsBaustein
+                Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Textbaustein
         End Select
 
         Me.HKZ = RP.HKZ
@@ -684,7 +684,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         Dim EP As Double = Me.EP
 
         Select Case Zeilentyp
-            Case evrovanProjektauftrag.AuftragPositionsarten.Normalposition
+            Case evrovanProjektauftrag.AuftragPositionsarten.Z_Pos
                 ' Alternative and eventual normal rows get AA and AV. CopyFromRegiePosition has no
                 ' case for these codes, so copying back leaves Zeilentyp as it was.
                 If Me.Alternativ Then

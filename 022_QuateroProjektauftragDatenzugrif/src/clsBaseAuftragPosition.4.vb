@@ -402,7 +402,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 				Dim blnHatDruckAufmaß As Boolean = False
 
 				If AktAnzeigeMenge = 0 Then
-					Warnungen.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnungtyp, clsPositionFehlerWarnung.Fehlernummern.PositionIstEinheitenPaket, "Paketanfang ohne Menge"))
+					Warnungen.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.PaketAnfangOhneMenge, "Paketanfang ohne Menge"))
 				Else
 
 				End If
@@ -512,10 +512,10 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 					' judged by EP or PaketEP instead of DruckEP.
 					If Zeilentyp <> 70 Then
 						If DruckEP = 0 And Not IsPaketAnfang Then
-							Warnungen.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnungtyp, clsPositionFehlerWarnung.Fehlernummern.PositionIstEinheitenPreis, "Position ohne Preis"))
+							Warnungen.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.PositionOhnePreis, "Position ohne Preis"))
 						Else If IsPaketAnfang Then
 							If EP = 0 And PaketEP = 0 Then
-								Warnungen.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnungtyp, clsPositionFehlerWarnung.Fehlernummern.PositionIstEinheitenPreis, "Position ohne Preis"))
+								Warnungen.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.PositionOhnePreis, "Position ohne Preis"))
 							End If
 
 						End If
@@ -557,7 +557,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 							' The warning appears when the print option that would include
 							' alternative positions is off for the current AuftragStatus. For a
 							' Schlussrechnung both SchlussRech_AD and AuftBest_AD must be off.
-							If (AuftragStatus = TypAuftragStatus.StatusAuftragSchlussrechnung AndAlso Projektauftrag.AuftragDaten.SchlussRech_AD = False AndAlso Projektauftrag.AuftragDaten.AuftBest_AD = False) OrElse (AuftragStatus = TypAuftragStatus.StatusAuftragsAngebot AndAlso Projektauftrag.AuftragDaten.AuftBest_AD = False) OrElse (AuftragStatus = TypAuftragStatus.StatusAuftragsBestätigung AndAlso Projektauftrag.AuftragDaten.ABRech_AD = False) Then
+							If (AuftragStatus = TypAuftragStatus.StatusSchlußRechnung AndAlso Projektauftrag.AuftragDaten.SchlussRech_AD = False AndAlso Projektauftrag.AuftragDaten.AuftBest_AD = False) OrElse (AuftragStatus = TypAuftragStatus.StatusAngebot AndAlso Projektauftrag.AuftragDaten.AuftBest_AD = False) OrElse (AuftragStatus = TypAuftragStatus.StatusAuftragBestätigung AndAlso Projektauftrag.AuftragDaten.ABRech_AD = False) Then
 								Warnungen.Add(New clsPositionFehlerWarnung("Alternative Position wird nicht gedruckt (Druckoptionen prüfen)", Me))
 							Else
 
@@ -569,7 +569,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 
 						If Eventual Then
 
-							If (AuftragStatus = TypAuftragStatus.StatusAuftragSchlussrechnung AndAlso Projektauftrag.AuftragDaten.SchlussRech_ED = False AndAlso Projektauftrag.AuftragDaten.AuftBest_ED = False) OrElse (AuftragStatus = TypAuftragStatus.StatusAuftragsAngebot AndAlso Projektauftrag.AuftragDaten.AuftBest_ED = False) OrElse (AuftragStatus = TypAuftragStatus.StatusAuftragsBestätigung AndAlso Projektauftrag.AuftragDaten.ABRech_ED = False) Then
+							If (AuftragStatus = TypAuftragStatus.StatusSchlußRechnung AndAlso Projektauftrag.AuftragDaten.SchlussRech_ED = False AndAlso Projektauftrag.AuftragDaten.AuftBest_ED = False) OrElse (AuftragStatus = TypAuftragStatus.StatusAngebot AndAlso Projektauftrag.AuftragDaten.AuftBest_ED = False) OrElse (AuftragStatus = TypAuftragStatus.StatusAuftragBestätigung AndAlso Projektauftrag.AuftragDaten.ABRech_ED = False) Then
 								Warnungen.Add(New clsPositionFehlerWarnung("Eventuale Position wird nicht gedruckt (Druckoptionen prüfen)", Me))
 							Else
 
@@ -595,7 +595,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 				' Zeilentyp 70 and 80 refer to a range by LfdZaehler. Both ends must exist and lie
 				' at or before this position, and the end must not come before the start.
 				If ParentPositionCollection.Item_LfdZaehler(VonLfdZaehler) Is Nothing Then
-					Fehler.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehlertyp, clsPositionFehlerWarnung.Fehlernummern.PositionseingrenzungUngültig, "Ungültige Positionseingrenzung - Startposition nicht gefunden"))
+					Fehler.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.EingrenzungFalsch, "Ungültige Positionseingrenzung - Startposition nicht gefunden"))
 				Else If CType(ParentPositionCollection, clsBasePositionCollection).IndexOf(Me) < CType(ParentPositionCollection, clsBasePositionCollection).IndexOf(ParentPositionCollection.Item_LfdZaehler(VonLfdZaehler)) Then
 					Fehler.Add(New clsPositionFehlerWarnung("Ungültige Positionseingrenzung - Startposition liegt hinter Position", Me))
 				Else
@@ -603,11 +603,11 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 				End If
 
 				If ParentPositionCollection.Item_LfdZaehler(BisLfdZaehler) Is Nothing Then
-					Fehler.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehlertyp, clsPositionFehlerWarnung.Fehlernummern.PositionseingrenzungUngültig, "Ungültige Positionseingrenzung - Endeposition nicht gefunden"))
+					Fehler.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.EingrenzungFalsch, "Ungültige Positionseingrenzung - Endeposition nicht gefunden"))
 				Else If CType(ParentPositionCollection, clsBasePositionCollection).IndexOf(Me) < CType(ParentPositionCollection, clsBasePositionCollection).IndexOf(ParentPositionCollection.Item_LfdZaehler(BisLfdZaehler)) Then
-					Fehler.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehlertyp, clsPositionFehlerWarnung.Fehlernummern.PositionseingrenzungUngültig, "Ungültige Positionseingrenzung - Endeposition liegt hinter Position"))
+					Fehler.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.EingrenzungFalsch, "Ungültige Positionseingrenzung - Endeposition liegt hinter Position"))
 				Else If CType(ParentPositionCollection, clsBasePositionCollection).IndexOf(ParentPositionCollection.Item_LfdZaehler(BisLfdZaehler)) < CType(ParentPositionCollection, clsBasePositionCollection).IndexOf(ParentPositionCollection.Item_LfdZaehler(VonLfdZaehler)) Then
-					Fehler.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehlertyp, clsPositionFehlerWarnung.Fehlernummern.PositionseingrenzungUngültig, "Ungültige Positionseingrenzung - Endeposition liegt vor Startposition"))
+					Fehler.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.EingrenzungFalsch, "Ungültige Positionseingrenzung - Endeposition liegt vor Startposition"))
 				Else
 
 				End If
@@ -740,7 +740,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 
 					For Each objMeldung As clsPositionFehlerWarnung In XRechnungMeldungen
 						' XRechnung messages are routed to Fehler or Warnungen by their own Art.
-						If objMeldung.Art = clsPositionFehlerWarnung.TypArt.Fehlertyp Then
+						If objMeldung.Art = clsPositionFehlerWarnung.TypArt.Fehler Then
 							Fehler.Add(objMeldung)
 						Else
 							Warnungen.Add(objMeldung)

@@ -176,12 +176,12 @@ Partial Public MustInherit Class clsBaseAuftragPosition
             ' PreisProLohnMinute kopieren wir hier noch nicht, dafür in CopyDirektFromBaseAuftragPosition
             MinutenWahlDirekt = P.MinutenWahl
 
-            If (Kopieroptionen And ProjektRegieGlobals.TypPositionKopieroptionen.mitOhneLohnminutenEKPreis) = ProjektRegieGlobals.TypPositionKopieroptionen.mitOhneLohnminutenEKPreis Then
+            If (Kopieroptionen And ProjektRegieGlobals.TypPositionKopieroptionen.PreisProLohnminKopieren) = ProjektRegieGlobals.TypPositionKopieroptionen.PreisProLohnminKopieren Then
                 If (Kopieroptionen And ProjektRegieGlobals.TypPositionKopieroptionen.MittelwertLohnEK_Anwenden) = ProjektRegieGlobals.TypPositionKopieroptionen.MittelwertLohnEK_Anwenden Then
                     PreisProLohnMinuteDirekt = P.PreisProLohnMinute
 
                     AuslösungProStd = P.AuslösungProStd
-                ElseIf (Kopieroptionen And ProjektRegieGlobals.TypPositionKopieroptionen.BasispreisanteileVonProjektauftragToMinuteAnwenden) = ProjektRegieGlobals.TypPositionKopieroptionen.BasispreisanteileVonProjektauftragToMinuteAnwenden Then
+                ElseIf (Kopieroptionen And ProjektRegieGlobals.TypPositionKopieroptionen.PreisProLohnminVonZielUebernehmen) = ProjektRegieGlobals.TypPositionKopieroptionen.PreisProLohnminVonZielUebernehmen Then
                     ' The base prices of the project order are applied only when the source
                     ' has labour minutes. With zero minutes the minute price, overheads and
                     ' wage-linked costs already on this position stay as they are.
@@ -233,11 +233,11 @@ Partial Public MustInherit Class clsBaseAuftragPosition
             For lt As Byte = 1 To 9
                 KNR(lt) = P.KNR(lt)
                 'Kopieroptionen richtig interpretieren...
-                If (Kopieroptionen And ProjektRegieGlobals.TypPositionKopieroptionen.Kurztexte) = ProjektRegieGlobals.TypPositionKopieroptionen.Kurztexte Then
+                If (Kopieroptionen And ProjektRegieGlobals.TypPositionKopieroptionen.KurztextUebernehmen) = ProjektRegieGlobals.TypPositionKopieroptionen.KurztextUebernehmen Then
                     Kurz(lt) = P.Kurz(lt)
                 End If
             Next
-            If (Kopieroptionen And ProjektRegieGlobals.TypPositionKopieroptionen.Langtexte) = ProjektRegieGlobals.TypPositionKopieroptionen.Langtexte Then
+            If (Kopieroptionen And ProjektRegieGlobals.TypPositionKopieroptionen.LangtextUebernehmen) = ProjektRegieGlobals.TypPositionKopieroptionen.LangtextUebernehmen Then
                 Langtext = P.Langtext
             End If
         End If
@@ -535,7 +535,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
             End If
 
             PropertyChanged(NameOf(Selected1))
-            PropertyChanged(NameOf(AnzeigeFarbe))
+            PropertyChanged("AnzeigeFarbe")
         End Set
     End Property
 
@@ -581,7 +581,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
             End If
 
             PropertyChanged(NameOf(Selected2))
-            PropertyChanged(NameOf(AnzeigeFarbe))
+            PropertyChanged("AnzeigeFarbe")
         End Set
     End Property
 
@@ -659,7 +659,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                 PropertyChanged(NameOf(VonPositionCollection))
                 PropertyChanged(NameOf(BisPositionCollection))
             End If
-            PropertyChanged(NameOf(TextBoxBorder))
+            PropertyChanged("TextBoxBorder")
         End Set
     End Property
 
@@ -807,7 +807,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
             Exit Sub
         End If
 
-        If KalkPos.Zeilentyp = AuftragPositionsarten.PositionenMitOhnePreis Then Exit Sub
+        If KalkPos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.PositionenMitOhnePreis Then Exit Sub
 
         If KalkPos.PreisProLohnMinute <= 0 Then
             Exit Sub

@@ -9,7 +9,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
     Inherits clsBaseProjektRegiePosition
 
 #Region "Kalkulation"
-    Public Overloads Shared Sub PositionKalkulieren(ByVal KalkPos As clsBaseAuftragPosition, ByRef SaveInKalkDetails As clsKalkulationDetails, ByVal MittelwertLohnEKBestimmen As Boolean, ByVal DruckwerteKalkulieren As Boolean, ByVal UPosKalkUnterdrücken As Boolean, Optional ByVal TeilKalkulation As clsBaseTeilKalkulation = Nothing)
+    Public Overloads Shared Sub PositionKalkulieren(ByVal KalkPos As clsBaseAuftragPosition, ByRef SaveInKalkDetails As clsKalkulationDetails, ByVal MittelwertLohnEKBestimmen As Boolean, ByVal DruckwerteKalkulieren As Boolean, Optional ByVal UPosKalkUnterdrücken As Boolean = False, Optional ByVal TeilKalkulation As clsBaseTeilKalkulation = Nothing)
         Dim AuftragPos As clsAuftragPosition = TryCast(KalkPos, clsAuftragPosition)
         Try
             KalkPos.WirdKalkuliert = True
@@ -66,22 +66,22 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                         ' against the position's own labour and material/third-party prices
                         ' rather than DruckEP.
                         If Not KalkPos.HatUnterPos OrElse Not KalkPos.ParentPositionCollection.KalkulationOptionen.UnterpositionenKalkulieren Then
-                            If KalkPos.Zeilentyp = AuftragPositionsarten.Stundenlohn Then
+                            If KalkPos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_StundenLohn Then
                                 ' Target labour price for hourly lines is round2(round2(EP *
                                 ' Multi) * (1 + percent/100)). The percent applies only with
                                 ' ZuschlagAufLohn. Example: EP 45.00, Multi 1.5 gives 67.50;
                                 ' plus 10 % gives 74.25. The rounding difference is pushed
                                 ' into the labour shares.
-                                clsRundung.RundungsdifferenzAusgleichen(clsRundung.TypRundungsvariante.Kaufmaennisch, UtilDouble.SetNachkomma(UtilDouble.SetNachkomma(KalkPos.EP * KalkPos.Multi, 2) * (1 + IIf(KalkPos.ZuschlagAufLohn, KalkPos.ProzentZuAbschlag / 100, 0)), 2), 2, SaveInKalkDetails.LohnEK, .LohnAufschlag, .LohnZuschlag, .LohnAbschlag)
+                                clsRundung.RundungsdifferenzAusgleichen(clsRundung.TypRundungsvariante.ErstRundenDannSummieren, UtilDouble.SetNachkomma(UtilDouble.SetNachkomma(KalkPos.EP * KalkPos.Multi, 2) * (1 + IIf(KalkPos.ZuschlagAufLohn, KalkPos.ProzentZuAbschlag / 100, 0)), 2), 2, SaveInKalkDetails.LohnEK, .LohnAufschlag, .LohnZuschlag, .LohnAbschlag)
                             Else
-                                clsRundung.RundungsdifferenzAusgleichen(clsRundung.TypRundungsvariante.Kaufmaennisch, KalkPos.LohnEP, 2, SaveInKalkDetails.LohnEK, .LohnAufschlag, .LohnZuschlag, .LohnAbschlag)
+                                clsRundung.RundungsdifferenzAusgleichen(clsRundung.TypRundungsvariante.ErstRundenDannSummieren, KalkPos.LohnEP, 2, SaveInKalkDetails.LohnEK, .LohnAufschlag, .LohnZuschlag, .LohnAbschlag)
                             End If
-                            clsRundung.RundungsdifferenzAusgleichen(clsRundung.TypRundungsvariante.Kaufmaennisch, KalkPos.MaterialFremdEP(), 2, SaveInKalkDetails.MaterialEK, .MaterialAufschlag, .MaterialZuschlag, .MaterialAbschlag, SaveInKalkDetails.FremdEK, .FremdAufschlag, .FremdZuschlag, .FremdAbschlag)
+                            clsRundung.RundungsdifferenzAusgleichen(clsRundung.TypRundungsvariante.ErstRundenDannSummieren, KalkPos.MaterialFremdEP(), 2, SaveInKalkDetails.MaterialEK, .MaterialAufschlag, .MaterialZuschlag, .MaterialAbschlag, SaveInKalkDetails.FremdEK, .FremdAufschlag, .FremdZuschlag, .FremdAbschlag)
                         Else
                             If Not KalkPos.OhneBerechnung Then
                                 ' Unbilled positions get no rounding balance against the print
                                 ' price.
-                                clsRundung.RundungsdifferenzAusgleichen(clsRundung.TypRundungsvariante.Kaufmaennisch, KalkPos.DruckEP, 2, SaveInKalkDetails.MaterialEK, .MaterialAufschlag, .MaterialZuschlag, .MaterialAbschlag, SaveInKalkDetails.LohnEK, .LohnAufschlag, .LohnZuschlag, .LohnAbschlag, SaveInKalkDetails.FremdEK, .FremdAufschlag, .FremdZuschlag, .FremdAbschlag)
+                                clsRundung.RundungsdifferenzAusgleichen(clsRundung.TypRundungsvariante.ErstRundenDannSummieren, KalkPos.DruckEP, 2, SaveInKalkDetails.MaterialEK, .MaterialAufschlag, .MaterialZuschlag, .MaterialAbschlag, SaveInKalkDetails.LohnEK, .LohnAufschlag, .LohnZuschlag, .LohnAbschlag, SaveInKalkDetails.FremdEK, .FremdAufschlag, .FremdZuschlag, .FremdAbschlag)
                             End If
                         End If
 
@@ -101,7 +101,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                     Else
                         ' Euro surcharge/discount lines store EP as a discount when GP is
                         ' negative and as a surcharge otherwise. Unbilled lines store nothing.
-                        If KalkPos.Zeilentyp = AuftragPositionsarten.EURZuAbschlag Then
+                        If KalkPos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_EUR_Zuschlag Then
                             If Not KalkPos.OhneBerechnung Then
                                 If KalkPos.GP < 0 Then
                                     .EURAbschlag = KalkPos.EP
@@ -228,10 +228,10 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                                     ' An hourly line counts as one hour per unit and adds its
                                     ' labour price. A work-value line adds one work value and
                                     ' its minutes.
-                                    If KalkPos.Zeilentyp = AuftragPositionsarten.Stundenlohn Then
+                                    If KalkPos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_StundenLohn Then
                                         .LohnStunden += 1
                                         .LohnStundenPreis += KalkPos.LohnEP
-                                    ElseIf KalkPos.Zeilentyp = AuftragPositionsarten.Arbeitswert Then
+                                    ElseIf KalkPos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Arbeitswert Then
                                         .ArbeitswerteMinuten += KalkPos.ParentPositionCollection.MinutenProArbeitswert
                                         .ArbeitswerteAnzahl += 1
                                     End If

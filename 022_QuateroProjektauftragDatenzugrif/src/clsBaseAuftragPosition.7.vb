@@ -91,22 +91,22 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                             ' keeps these values flowing up through every nesting level, even
                             ' where a level has no such item of its own.
                             If AktPos.Alternativ OrElse (Not AktPos.KalkDetailsAlternativ Is Nothing) Then
-                                If KalkDetailsAlternativ Is Nothing Then KalkDetailsAlternativ = New clsKalkulationDetails(, Me)
+                                If KalkDetailsAlternativ Is Nothing Then KalkDetailsAlternativ = New clsKalkulationDetails(MWSTID, Me)
                             End If
                             If AktPos.Eventual OrElse (Not AktPos.KalkDetailsEventual Is Nothing) Then
-                                If KalkDetailsEventual Is Nothing Then KalkDetailsEventual = New clsKalkulationDetails(, Me)
+                                If KalkDetailsEventual Is Nothing Then KalkDetailsEventual = New clsKalkulationDetails(MWSTID, Me)
                             End If
 
                             If AktPos.Fixpreis OrElse Not AktPos.KalkDetails_Fix Is Nothing Then
-                                If KalkDetails_Fix Is Nothing Then KalkDetails_Fix = New clsKalkulationDetails(, Me)
+                                If KalkDetails_Fix Is Nothing Then KalkDetails_Fix = New clsKalkulationDetails(MWSTID, Me)
                             End If
                             If (AktPos.Fixpreis AndAlso AktPos.Alternativ) OrElse
                                Not AktPos.KalkDetailsAlternativ_Fix Is Nothing Then
-                                If KalkDetailsAlternativ_Fix Is Nothing Then KalkDetailsAlternativ_Fix = New clsKalkulationDetails(, Me)
+                                If KalkDetailsAlternativ_Fix Is Nothing Then KalkDetailsAlternativ_Fix = New clsKalkulationDetails(MWSTID, Me)
                             End If
                             If (AktPos.Fixpreis AndAlso AktPos.Eventual) OrElse
                                Not AktPos.KalkDetailsEventual_Fix Is Nothing Then
-                                If KalkDetailsEventual_Fix Is Nothing Then KalkDetailsEventual_Fix = New clsKalkulationDetails(, Me)
+                                If KalkDetailsEventual_Fix Is Nothing Then KalkDetailsEventual_Fix = New clsKalkulationDetails(MWSTID, Me)
                             End If
 
                             ' Among sub-groups, only those not ignored and marked
@@ -140,28 +140,28 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 
                                             If AktPos.Alternativ Then
 
-                                                clsKalkulationDetails.WerteUebertragen(KalkDetailsAlternativ, AktPos.KalkDetails, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                clsKalkulationDetails.WerteUebertragen(KalkDetailsAlternativ, AktPos.KalkDetails, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
                                                 If AktPos.Fixpreis Then
-                                                    clsKalkulationDetails.WerteUebertragen(KalkDetailsAlternativ_Fix, AktPos.KalkDetails, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                    clsKalkulationDetails.WerteUebertragen(KalkDetailsAlternativ_Fix, AktPos.KalkDetails, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
                                                 End If
 
                                             ElseIf AktPos.Eventual Then
 
-                                                clsKalkulationDetails.WerteUebertragen(KalkDetailsEventual, AktPos.KalkDetails, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                clsKalkulationDetails.WerteUebertragen(KalkDetailsEventual, AktPos.KalkDetails, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
                                                 If AktPos.Fixpreis Then
-                                                    clsKalkulationDetails.WerteUebertragen(KalkDetailsEventual_Fix, AktPos.KalkDetails, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                    clsKalkulationDetails.WerteUebertragen(KalkDetailsEventual_Fix, AktPos.KalkDetails, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
                                                 End If
 
                                             ElseIf Not (AktPos.OhneBerechnung) Then
 
                                                 If (AktPos.Fixpreis) Then
-                                                    clsKalkulationDetails.WerteUebertragen(KalkDetails_Fix, AktPos.KalkDetails, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                    clsKalkulationDetails.WerteUebertragen(KalkDetails_Fix, AktPos.KalkDetails, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
                                                 End If
 
                                                 ' Sub-group totals are added as they stand, with no
                                                 ' quantity factor. Ordinary lines below are
                                                 ' multiplied by their displayed quantity.
-                                                clsKalkulationDetails.WerteUebertragen(KalkDetails, AktPos.KalkDetails, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                clsKalkulationDetails.WerteUebertragen(KalkDetails, AktPos.KalkDetails, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
 
                                                 If clsProjektauftrag.GlobaleVorgaben.MehrereMWSTSaetzeMoeglich Then
 
@@ -172,7 +172,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                                                             KalkDetails_NachMWST(Kd.MWSTID) = CreateKalkDetails()
                                                             KalkDetails_NachMWST(Kd.MWSTID).MWSTID = Kd.MWSTID
                                                         End If
-                                                        clsKalkulationDetails.WerteUebertragen(KalkDetails_NachMWST(Kd.MWSTID), AktPos.KalkDetails_NachMWST(Kd.MWSTID) * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                        clsKalkulationDetails.WerteUebertragen(KalkDetails_NachMWST(Kd.MWSTID), AktPos.KalkDetails_NachMWST(Kd.MWSTID) * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
                                                     Next
 
                                                 End If
@@ -185,15 +185,15 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                                             If Not (AktPos.OhneBerechnung) Then
 
                                                 If Not AktPos.KalkDetails_Fix Is Nothing Then
-                                                    clsKalkulationDetails.WerteUebertragen(KalkDetails_Fix, AktPos.KalkDetails_Fix, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                    clsKalkulationDetails.WerteUebertragen(KalkDetails_Fix, AktPos.KalkDetails_Fix, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
                                                 End If
 
                                                 If Not AktPos.KalkDetailsAlternativ_Fix Is Nothing Then
-                                                    clsKalkulationDetails.WerteUebertragen(KalkDetailsAlternativ_Fix, AktPos.KalkDetailsAlternativ_Fix, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                    clsKalkulationDetails.WerteUebertragen(KalkDetailsAlternativ_Fix, AktPos.KalkDetailsAlternativ_Fix, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
                                                 End If
 
                                                 If Not AktPos.KalkDetailsEventual_Fix Is Nothing Then
-                                                    clsKalkulationDetails.WerteUebertragen(KalkDetailsEventual_Fix, AktPos.KalkDetailsEventual_Fix, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                    clsKalkulationDetails.WerteUebertragen(KalkDetailsEventual_Fix, AktPos.KalkDetailsEventual_Fix, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
                                                 End If
 
                                             End If
@@ -210,13 +210,13 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                                 ' Material lines add to the main totals in both modes, and
                                 ' without a quantity factor. Their fixed-price share is added
                                 ' only outside average mode.
-                                If AktPos.ZeilentypKalkulation = AuftragPositionsarten.Material Then
-                                    Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(KalkDetails, AktPos.KalkDetails, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                If AktPos.ZeilentypKalkulation = evrovanProjektauftrag.AuftragPositionsarten.Material Then
+                                    Quatero.ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(KalkDetails, AktPos.KalkDetails, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
 
                                     If Not MittelwertLohnEKBestimmen AndAlso AktPos.Fixpreis Then
                                         KalkDetails_Fix += AktPos.KalkDetails
                                     End If
-                                ElseIf AktPos.ZeilentypKalkulation = AuftragPositionsarten.Abschluss Then ' keine Berechnung
+                                ElseIf AktPos.ZeilentypKalkulation = evrovanProjektauftrag.AuftragPositionsarten.Abschluss Then ' keine Berechnung
                                     ' nicht dazuaddieren
                                 Else
 
@@ -236,11 +236,11 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 
                                             If AktPos.Alternativ Then
 
-                                                clsKalkulationDetails.WerteUebertragen(KalkDetailsAlternativ, AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                clsKalkulationDetails.WerteUebertragen(KalkDetailsAlternativ, AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
 
                                             ElseIf AktPos.Eventual Then
 
-                                                clsKalkulationDetails.WerteUebertragen(KalkDetailsEventual, AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                clsKalkulationDetails.WerteUebertragen(KalkDetailsEventual, AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
 
                                             ElseIf AktPos.OhneBerechnung Then    ' Ohne Berechnung
 
@@ -268,28 +268,28 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                                                 kdohneBerechnung.FremdZuschlag = 0
                                                 kdohneBerechnung.FremdAbschlag = 0
 
-                                                clsKalkulationDetails.WerteUebertragen(KalkDetails, kdohneBerechnung, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                clsKalkulationDetails.WerteUebertragen(KalkDetails, kdohneBerechnung, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
                                             Else
                                                 ' A package that holds alternative or optional items
                                                 ' also adds its package value to those buckets of
                                                 ' this group.
-                                                clsKalkulationDetails.WerteUebertragen(KalkDetails, AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                clsKalkulationDetails.WerteUebertragen(KalkDetails, AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
 
                                                 If Not AktPos.KalkDetailsAlternativ Is Nothing Then
-                                                    clsKalkulationDetails.WerteUebertragen(KalkDetailsAlternativ, AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                    clsKalkulationDetails.WerteUebertragen(KalkDetailsAlternativ, AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
                                                 End If
                                                 If Not AktPos.KalkDetailsEventual Is Nothing Then
-                                                    clsKalkulationDetails.WerteUebertragen(KalkDetailsEventual, AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                    clsKalkulationDetails.WerteUebertragen(KalkDetailsEventual, AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
                                                 End If
 
                                                 ' A fixed-price package adds its full value to the
                                                 ' fixed totals. Otherwise only the package's own
                                                 ' fixed-price part is added.
                                                 If AktPos.Fixpreis Then
-                                                    clsKalkulationDetails.WerteUebertragen(KalkDetails_Fix, AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                    clsKalkulationDetails.WerteUebertragen(KalkDetails_Fix, AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
                                                 Else
                                                     If Not AktPos.KalkDetails_Fix Is Nothing Then
-                                                        clsKalkulationDetails.WerteUebertragen(KalkDetails_Fix, AktPos.KalkDetails_Fix * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                        clsKalkulationDetails.WerteUebertragen(KalkDetails_Fix, AktPos.KalkDetails_Fix * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
                                                     End If
                                                 End If
 
@@ -300,7 +300,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                                                             KalkDetails_NachMWST(Kd.MWSTID) = CreateKalkDetails()
                                                             KalkDetails_NachMWST(Kd.MWSTID).MWSTID = Kd.MWSTID
                                                         End If
-                                                        clsKalkulationDetails.WerteUebertragen(KalkDetails_NachMWST(Kd.MWSTID), AktPos.KalkDetails_NachMWST(Kd.MWSTID) * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                        clsKalkulationDetails.WerteUebertragen(KalkDetails_NachMWST(Kd.MWSTID), AktPos.KalkDetails_NachMWST(Kd.MWSTID) * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
                                                     Next
                                                 End If
                                             End If
@@ -318,8 +318,8 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                                                     KalkDetailsAlternativ(AktPos.MWSTID) = New clsKalkulationDetails(AktPos.MWSTID, Me)
                                                 End If
 
-                                                clsKalkulationDetails.WerteUebertragen(KalkDetailsAlternativ, AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
-                                                clsKalkulationDetails.WerteUebertragen(KalkDetailsAlternativ(AktPos.MWSTID), AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                clsKalkulationDetails.WerteUebertragen(KalkDetailsAlternativ, AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
+                                                clsKalkulationDetails.WerteUebertragen(KalkDetailsAlternativ(AktPos.MWSTID), AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
 
                                             ElseIf AktPos.Eventual Then
 
@@ -327,14 +327,14 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                                                     KalkDetailsEventual(AktPos.MWSTID) = New clsKalkulationDetails(AktPos.MWSTID, Me)
                                                 End If
 
-                                                clsKalkulationDetails.WerteUebertragen(KalkDetailsEventual, AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
-                                                clsKalkulationDetails.WerteUebertragen(KalkDetailsEventual(AktPos.MWSTID), AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                clsKalkulationDetails.WerteUebertragen(KalkDetailsEventual, AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
+                                                clsKalkulationDetails.WerteUebertragen(KalkDetailsEventual(AktPos.MWSTID), AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
 
                                             Else
 
-                                                clsKalkulationDetails.WerteUebertragen(KalkDetails, AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                clsKalkulationDetails.WerteUebertragen(KalkDetails, AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
                                                 If AktPos.Fixpreis Then
-                                                    clsKalkulationDetails.WerteUebertragen(KalkDetails_Fix, AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                    clsKalkulationDetails.WerteUebertragen(KalkDetails_Fix, AktPos.KalkDetails * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
                                                 End If
 
                                                 ' The split by VAT rate is kept only when the global
@@ -347,7 +347,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                                                             KalkDetails_NachMWST(Kd.MWSTID) = CreateKalkDetails()
                                                             KalkDetails_NachMWST(Kd.MWSTID).MWSTID = Kd.MWSTID
                                                         End If
-                                                        clsKalkulationDetails.WerteUebertragen(KalkDetails_NachMWST(Kd.MWSTID), AktPos.KalkDetails_NachMWST(Kd.MWSTID) * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.mitFaktor)
+                                                        clsKalkulationDetails.WerteUebertragen(KalkDetails_NachMWST(Kd.MWSTID), AktPos.KalkDetails_NachMWST(Kd.MWSTID) * AktPos.AktAnzeigeMenge, clsKalkulationDetails.TypKalkWerteUebertragenModus.Addieren)
                                                     Next
                                                 End If
 
@@ -384,14 +384,14 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                     ' Subtotals and material subtotals are not computed in average mode. Lines
                     ' of the closing calculation are added to the collection's list every time
                     ' they are calculated.
-                    If ZeilentypKalkulation = AuftragPositionsarten.Abschluss Then
+                    If ZeilentypKalkulation = evrovanProjektauftrag.AuftragPositionsarten.Abschluss Then
                         If Not (MittelwertLohnEKBestimmen) Then
                             Me.ZwischensummeBerechnen()
                         End If
                         If IsRechAbschlussPosition Then
                             ParentPositionCollection.RechAbschlussPositionen.Add(Me)
                         End If
-                    ElseIf ZeilentypKalkulation = AuftragPositionsarten.Material Then             ' Berechnungsmaterial
+                    ElseIf ZeilentypKalkulation = evrovanProjektauftrag.AuftragPositionsarten.Material Then             ' Berechnungsmaterial
                         If Not (MittelwertLohnEKBestimmen) Then
                             Me.ZwischensummeBerechnen()
                         End If
@@ -417,11 +417,11 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                 ' change.
                 If Not (ParentPositionCollection.NoGesamtKalkScreenUpdate) Then
 
-                    If Not MittelwertLohnEKBestimmen AndAlso Zeilentyp <> AuftragPositionsarten.Inhalt AndAlso (
-                        Zeilentyp = AuftragPositionsarten.AuftragAbschluss OrElse
-                        Zeilentyp = AuftragPositionsarten.Abschluss OrElse
-                        Zeilentyp = AuftragPositionsarten.Material OrElse
-                        Zeilentyp = AuftragPositionsarten.Maschine _
+                    If Not MittelwertLohnEKBestimmen AndAlso Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Inhalt AndAlso (
+                        Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.AuftragAbschluss OrElse
+                        Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Abschluss OrElse
+                        Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Material OrElse
+                        Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Maschine _
                     ) Then
 
                         NotifyAllPropertiesChanged()

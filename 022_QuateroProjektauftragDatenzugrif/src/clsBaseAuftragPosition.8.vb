@@ -33,7 +33,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                 End If
                 PositionKalkulieren(Me, MittelwertLohnEKBestimmen, DruckwerteKalkulieren) 'PosKalkulieren', da ansonsten Aufruf UpcastMethode und endlose Rekursion
                 If MittelwertLohnEKBestimmen Then
-                    clsKalkulationDetails.WerteUebertragen(CType(MittelwertKalkDetails, clsKalkulationDetails), CType(objPos.KalkDetails, clsKalkulationDetails) * CType(objPos, clsBaseAuftragPosition).AktAnzeigeMenge, TypKalkWerteUebertragenModus.KalkAufteilung)
+                    clsKalkulationDetails.WerteUebertragen(CType(MittelwertKalkDetails, clsKalkulationDetails), CType(objPos.KalkDetails, clsKalkulationDetails) * CType(objPos, clsBaseAuftragPosition).AktAnzeigeMenge, TypKalkWerteUebertragenModus.Addieren)
                 Else
                     ' The start line's own values are kept apart so they can go both into its VAT
                     ' bucket and into the package totals.
@@ -52,9 +52,9 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                             KalkDetails_NachMWST(MWSTID) = CreateKalkDetails()
                             KalkDetails_NachMWST(MWSTID).MWSTID = MWSTID
                         End If
-                        ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(KalkDetails_NachMWST(MWSTID), KalkDetailsPaketAnfangPos, TypKalkWerteUebertragenModus.KalkAufteilung)
+                        ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(KalkDetails_NachMWST(MWSTID), KalkDetailsPaketAnfangPos, TypKalkWerteUebertragenModus.Addieren)
                     End If
-                    ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(KalkDetails, KalkDetailsPaketAnfangPos, TypKalkWerteUebertragenModus.KalkDirekt)
+                    ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(KalkDetails, KalkDetailsPaketAnfangPos, TypKalkWerteUebertragenModus.GleichSetzen)
                 End If
 
                 ' Set again before the loop so the guard holds while the following lines are
@@ -70,7 +70,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                     If CType(objPos, clsBaseAuftragPosition).IsPositionMitPreis() Then
                         ' A surcharge's details already hold amounts for its whole base, so they
                         ' are added without multiplying by quantity, unlike ordinary lines.
-                        If objPos.Zeilentyp = AuftragPositionsarten.Zuschlag Then
+                        If objPos.Zeilentyp = AuftragPositionsarten.Z_Zuschlag Then
                             If MittelwertLohnEKBestimmen Then
                                 'Für Zuschläge noch nichts berechnen
                             Else
@@ -78,7 +78,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                                 ' is added to the package totals.
                                 ZuschlagInPaketBerechnen(objPos, Me)
                                 If Not (CType(objPos, clsBaseAuftragPosition)).Alternativ AndAlso Not (CType(objPos, clsBaseAuftragPosition)).Eventual AndAlso Not (CType(objPos, clsBaseAuftragPosition)).Ignorieren Then
-                                    clsKalkulationDetails.WerteUebertragen(CType(KalkDetails, clsKalkulationDetails), CType(objPos.KalkDetails, clsKalkulationDetails), TypKalkWerteUebertragenModus.KalkAufteilung)
+                                    clsKalkulationDetails.WerteUebertragen(CType(KalkDetails, clsKalkulationDetails), CType(objPos.KalkDetails, clsKalkulationDetails), TypKalkWerteUebertragenModus.Addieren)
                                 End If
                                 VererbteKalkulationswerteÜbernehmen(Me)
                             End If
@@ -92,23 +92,23 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                                 ' Lohn_1 lines are also left out of the average pass.
                                 If Not (CType(objPos, clsBaseAuftragPosition)).Alternativ AndAlso Not (CType(objPos, clsBaseAuftragPosition)).Eventual AndAlso Not (CType(objPos, clsBaseAuftragPosition)).Ignorieren Then
                                     If objPos.Zeilentyp <> AuftragPositionsarten.Lohn_1 Then
-                                        clsKalkulationDetails.WerteUebertragen(CType(MittelwertKalkDetails, clsKalkulationDetails), CType(objPos.KalkDetails, clsKalkulationDetails) * CType(objPos, clsBaseAuftragPosition).AktAnzeigeMenge, TypKalkWerteUebertragenModus.KalkAufteilung, True, False)
+                                        clsKalkulationDetails.WerteUebertragen(CType(MittelwertKalkDetails, clsKalkulationDetails), CType(objPos.KalkDetails, clsKalkulationDetails) * CType(objPos, clsBaseAuftragPosition).AktAnzeigeMenge, TypKalkWerteUebertragenModus.Addieren, True, False)
                                     End If
                                 End If
                             Else
                                 If Not (CType(objPos, clsBaseAuftragPosition)).Alternativ AndAlso Not (CType(objPos, clsBaseAuftragPosition)).Eventual AndAlso Not (CType(objPos, clsBaseAuftragPosition)).Ignorieren Then
-                                    ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(KalkDetails, CType(objPos.KalkDetails, clsKalkulationDetails) * CType(objPos, clsBaseAuftragPosition).AktAnzeigeMenge, TypKalkWerteUebertragenModus.KalkAufteilung)
+                                    ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(KalkDetails, CType(objPos.KalkDetails, clsKalkulationDetails) * CType(objPos, clsBaseAuftragPosition).AktAnzeigeMenge, TypKalkWerteUebertragenModus.Addieren)
                                 End If
 
                                 ' Eventual and alternative sums of a line are collected
                                 ' separately, also scaled by quantity.
                                 If Not objPos.KalkDetailsEventual Is Nothing Then
                                     If KalkDetailsEventual Is Nothing Then KalkDetailsEventual = CreateKalkDetails()
-                                    clsKalkulationDetails.WerteUebertragen(KalkDetailsEventual, objPos.KalkDetailsEventual * CType(objPos, clsBaseAuftragPosition).AktAnzeigeMenge, TypKalkWerteUebertragenModus.KalkAufteilung, True, False)
+                                    clsKalkulationDetails.WerteUebertragen(KalkDetailsEventual, objPos.KalkDetailsEventual * CType(objPos, clsBaseAuftragPosition).AktAnzeigeMenge, TypKalkWerteUebertragenModus.Addieren, True, False)
                                 End If
                                 If Not objPos.KalkDetailsAlternativ Is Nothing Then
                                     If KalkDetailsAlternativ Is Nothing Then KalkDetailsAlternativ = CreateKalkDetails()
-                                    clsKalkulationDetails.WerteUebertragen(KalkDetailsAlternativ, objPos.KalkDetailsAlternativ * CType(objPos, clsBaseAuftragPosition).AktAnzeigeMenge, TypKalkWerteUebertragenModus.KalkAufteilung, True, False)
+                                    clsKalkulationDetails.WerteUebertragen(KalkDetailsAlternativ, objPos.KalkDetailsAlternativ * CType(objPos, clsBaseAuftragPosition).AktAnzeigeMenge, TypKalkWerteUebertragenModus.Addieren, True, False)
                                 End If
 
 
@@ -122,14 +122,14 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                                                 KalkDetails_NachMWST(objKalkUnterPos.MWSTID) = CreateKalkDetails()
                                                 KalkDetails_NachMWST(objKalkUnterPos.MWSTID).MWSTID = objKalkUnterPos.MWSTID
                                             End If
-                                            ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(KalkDetails_NachMWST(objKalkUnterPos.MWSTID), CType(objPos.KalkDetails_NachMWST(objKalkUnterPos.MWSTID), clsKalkulationDetails) * CType(objPos, clsBaseAuftragPosition).AktAnzeigeMenge, TypKalkWerteUebertragenModus.KalkAufteilung)
+                                            ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(KalkDetails_NachMWST(objKalkUnterPos.MWSTID), CType(objPos.KalkDetails_NachMWST(objKalkUnterPos.MWSTID), clsKalkulationDetails) * CType(objPos, clsBaseAuftragPosition).AktAnzeigeMenge, TypKalkWerteUebertragenModus.Addieren)
                                         Next
                                     Else
                                         If KalkDetails_NachMWST(CType(objPos, clsBaseAuftragPosition).MWSTID) Is Nothing Then
                                             KalkDetails_NachMWST(CType(objPos, clsBaseAuftragPosition).MWSTID) = CreateKalkDetails()
                                             KalkDetails_NachMWST(CType(objPos, clsBaseAuftragPosition).MWSTID).MWSTID = CType(objPos, clsBaseAuftragPosition).MWSTID
                                         End If
-                                        ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(KalkDetails_NachMWST(CType(objPos, clsBaseAuftragPosition).MWSTID), CType(objPos.KalkDetails, clsKalkulationDetails) * CType(objPos, clsBaseAuftragPosition).AktAnzeigeMenge, TypKalkWerteUebertragenModus.KalkAufteilung)
+                                        ProjektRegieauftrag.Basis.clsKalkulationDetails.WerteUebertragen(KalkDetails_NachMWST(CType(objPos, clsBaseAuftragPosition).MWSTID), CType(objPos.KalkDetails, clsKalkulationDetails) * CType(objPos, clsBaseAuftragPosition).AktAnzeigeMenge, TypKalkWerteUebertragenModus.Addieren)
                                     End If
                                 End If
                             End If
@@ -307,7 +307,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                     .Lohn = evrovanProjektauftrag.SetNachkomma(AnfangPreisLohn * multiplikator, 2)
                 End If
                 'Rundungsdifferenz ausgleichen
-                clsRundung.RundungsdifferenzAusgleichen(clsRundung.TypRundungsvariante.SummenProPosition, evrovanProjektauftrag.SetNachkomma(SummeZusa * multiplikator, 2), 2, _
+                clsRundung.RundungsdifferenzAusgleichen(clsRundung.TypRundungsvariante.ErstSummierenDannRunden, evrovanProjektauftrag.SetNachkomma(SummeZusa * multiplikator, 2), 2, _
                                                         .MaterialAbschlag, _
                                                         .LohnAbschlag, _
                                                         .FremdAbschlag)
@@ -323,7 +323,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                     .Material = evrovanProjektauftrag.SetNachkomma(AnfangPreisMat * multiplikator, 2)
                 End If
                 If objZuschlagPos.ZuschlagAufLohn = True Then
-                    If objPos.Zeilentyp = AuftragPositionsarten.Zuschlag Then
+                    If objPos.Zeilentyp = AuftragPositionsarten.Z_Zuschlag Then
                         .LohnZuschlag = evrovanProjektauftrag.SetNachkomma(AnfangPreisLohn * multiplikator, 2)
                         .LohnZuschlagEK = evrovanProjektauftrag.SetNachkomma(AnfangPreisLohnEK * multiplikator, 2)
                         .Lohn = evrovanProjektauftrag.SetNachkomma(AnfangPreisLohn * multiplikator, 2)
@@ -334,7 +334,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                     End If
                 End If
                 'Rundungsdifferenz ausgleichen
-                clsRundung.RundungsdifferenzAusgleichen(clsRundung.TypRundungsvariante.SummenProPosition, evrovanProjektauftrag.SetNachkomma(SummeZusa * multiplikator, 2), 2, _
+                clsRundung.RundungsdifferenzAusgleichen(clsRundung.TypRundungsvariante.ErstSummierenDannRunden, evrovanProjektauftrag.SetNachkomma(SummeZusa * multiplikator, 2), 2, _
                                                        .MaterialZuschlag, _
                                                        .LohnZuschlag, _
                                                        .FremdZuschlag)
@@ -536,7 +536,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         Get
             If (Alternativ OrElse Eventual) Then 'Nicht bei Alternativ-Positionen
                 Return 0
-            ElseIf Not (Not HierarchieHöher(0) AndAlso Zeilentyp <> AuftragPositionsarten.Zuschlag) OrElse Zeilentyp = AuftragPositionsarten.Zuschlag_ohne_Berechnung Then
+            ElseIf Not (Not HierarchieHöher(0) AndAlso Zeilentyp <> AuftragPositionsarten.Z_Zuschlag) OrElse Zeilentyp = AuftragPositionsarten.Zuschlag_ohne_Berechnung Then
 
                 Return SetNachkomma(DruckEP, 2)
             Else
@@ -558,7 +558,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         Get
             ' A surcharge's quantity is a percentage, so GP is the rounded sum of its EP parts
             ' rather than quantity times EP.
-            If Zeilentyp = AuftragPositionsarten.Zuschlag OrElse Zeilentyp = AuftragPositionsarten.Zuschlag_ohne_Berechnung Then
+            If Zeilentyp = AuftragPositionsarten.Z_Zuschlag OrElse Zeilentyp = AuftragPositionsarten.Zuschlag_ohne_Berechnung Then
                 Return SetNachkomma(LohnEP + MaterialEP + FremdEP, 2)
             Else
                 If IsRechAbschlussPosition Then

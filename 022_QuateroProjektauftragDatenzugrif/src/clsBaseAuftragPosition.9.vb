@@ -73,7 +73,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         Get
             ' Only Position lines hold their purchase price in EP. Other lines read it from
             ' KalkDetails or give 0.
-            If Me.Zeilentyp = AuftragPositionsarten.Position Then
+            If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Pos Then
                 Return EP
             Else
                 If Me.KalkDetailsVerwenden = True Then
@@ -85,7 +85,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
             End If
         End Get
         Set(ByVal Value As Double)
-            If Me.Zeilentyp = AuftragPositionsarten.Position Then
+            If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Pos Then
                 ' Only Position lines store the value, but the change notice is raised for
                 ' every line type.
                 EP = Value
@@ -112,7 +112,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 
     Public Property MaterialAufschlagEP() As Double
         Get
-            If Me.Zeilentyp = AuftragPositionsarten.Position Then
+            If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Pos Then
                 If Me.DruckwerteKalk Then
                     If Me.ParentPositionCollection.KalkulationOptionen.MaterialEKRohstoffZuschlaegeKalkulieren = True Then
                         ' Markup amount = EP * (Multi - 1). Example: EP 50 and Multi 1.2 give
@@ -149,7 +149,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 
     Public Property MaterialZuAbschlagAnteilEP() As Double
         Get
-            If Me.Zeilentyp = AuftragPositionsarten.Position Then
+            If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Pos Then
                 If Me.ZuschlagAufMaterial Then
 
                     ' The surcharge share is the material price minus the amount without
@@ -178,14 +178,14 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         Get
             ' Only Fremdleistung lines keep their purchase price in EP. Other line types read
             ' 0 and ignore writes.
-            If Me.Zeilentyp = AuftragPositionsarten.Fremdleistung Then
+            If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Fremdleistung Then
                 Return EP
             Else
                 Return 0
             End If
         End Get
         Set(ByVal Value As Double)
-            If Me.Zeilentyp = AuftragPositionsarten.Fremdleistung Then
+            If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Fremdleistung Then
                 EP = Value
             End If
         End Set
@@ -193,7 +193,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 
     Public Property FremdAufschlagEP() As Double
         Get
-            If Me.Zeilentyp = AuftragPositionsarten.Fremdleistung Then
+            If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Fremdleistung Then
                 Return SetNachkomma(EP * (Multi - 1), 4)
             Else
                 Return 0
@@ -208,7 +208,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
     End Property
 
     Public Function FremdEPOhneProzZuschlag() As Double
-        If Me.Zeilentyp = AuftragPositionsarten.Fremdleistung Then
+        If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Fremdleistung Then
             If Me.ParentPositionCollection IsNot Nothing AndAlso Me.ParentPositionCollection.DruckwerteKalkulieren = True Then
                 If Me.IsPositionMitPreis Then
                     ' Fremdleistung lines only. The result is EP * Multi to 4 places,
@@ -229,7 +229,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 
     Public Property FremdZuAbschlagAnteilEP() As Double
         Get
-            If Me.Zeilentyp = AuftragPositionsarten.Fremdleistung Then
+            If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Fremdleistung Then
                 If Me.ZuschlagAufMaterial Then
                     Return FremdEP - FremdEPOhneProzZuschlag()
                 Else
@@ -247,7 +247,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
     ''' liefert den EK Zuschlagsbetrag ohne Aufschlag
     ''' </summary>
     Friend Function FremdEKZuAbschlagAnteilEP() As Double
-        If Me.Zeilentyp = AuftragPositionsarten.Fremdleistung Then
+        If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Fremdleistung Then
             If Me.IsPositionMitPreis = True AndAlso Me.ZuschlagAufMaterial = True Then
                 ' The surcharge is based on the purchase price without the Multi markup.
                 ' Example: EP 200 at 5 % gives 10.
@@ -261,13 +261,13 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         Get
             ' Fremdleistung lines are priced like material through MaterialFremdEP, but they
             ' keep their Para35 share.
-            If Me.Zeilentyp = AuftragPositionsarten.Fremdleistung Then
+            If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Fremdleistung Then
                 Return MaterialFremdEP()
             Else
 
                 If (Me.KalkDetailsVerwenden = True) Then
                     If Me.KalkDetails Is Nothing = False Then
-                        If Me.Zeilentyp = AuftragPositionsarten.Material Then
+                        If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Material Then
                             Return KalkDetails.Fremd
                         Else
                             Return KalkDetails.Fremd
@@ -319,7 +319,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 
     Public Overridable Property FremdEP4NK() As Double
         Get
-            If Me.Zeilentyp = AuftragPositionsarten.Fremdleistung Then
+            If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Fremdleistung Then
                 Dim BruttoFremdGP As Double
 
                 ' Rounding to 4 places happens both before and after the surcharge. Example:
@@ -340,7 +340,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 
                 If (Me.KalkDetailsVerwenden = True) Then
                     If Me.KalkDetails Is Nothing = False Then
-                        If Me.Zeilentyp = AuftragPositionsarten.Material Then
+                        If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Material Then
                             Return KalkDetails.Fremd
                         Else
                             Return KalkDetails.Fremd
@@ -442,7 +442,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
     ''' labour.
     ''' </summary>
     Private Function MaterialFremdEP() As Double
-        If Me.Zeilentyp = AuftragPositionsarten.Spezialposition Then
+        If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Spezialposition Then
             Return 0
         Else
 
@@ -458,7 +458,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 
             End If
 
-            If Zeilentyp <> AuftragPositionsarten.Fremdleistung Then
+            If Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Z_Fremdleistung Then
                 ' A Para35Anteil above 0 moves that share of the material or subcontracted
                 ' price out of this amount (LohnEP adds it back as labour). Without a parent
                 ' collection the deduction still applies. Fremdleistung lines never lose the
@@ -482,7 +482,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 
             ' ZeilentypKalkulation decides here, while other members check Zeilentyp. Only
             ' Position and Material2 lines compute their price from EP.
-            If (ZeilentypKalkulation() = AuftragPositionsarten.Position) OrElse (CType(ZeilentypKalkulation(), AuftragPositionsarten) = AuftragPositionsarten.Material2) Then
+            If (ZeilentypKalkulation() = evrovanProjektauftrag.AuftragPositionsarten.Z_Pos) OrElse (CType(ZeilentypKalkulation(), evrovanProjektauftrag.AuftragPositionsarten) = evrovanProjektauftrag.AuftragPositionsarten.Material2) Then
                 Return MaterialFremdEP()
             Else
                 If (Me.KalkDetailsVerwenden = True) Then
@@ -583,7 +583,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 
     Public Overridable Property MaterialEP4NK() As Double
         Get
-            If Me.Zeilentyp = AuftragPositionsarten.Position Then
+            If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Pos Then
                 Dim BruttoMaterialGP As Double
 
                 If Me.ParentPositionCollection IsNot Nothing AndAlso Me.ParentPositionCollection.UseRundung = True Then
@@ -657,7 +657,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
     ''' </summary>
     Private Function KalkDetailsVerwenden() As Boolean
         If Not ((Me.IsHierarchiestufe = False) AndAlso _
-            (Not Me.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Leerzeile) AndAlso _
+            (Not Me.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Leerzeilen) AndAlso _
             (Not Me.Zeilentyp = Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Material)) OrElse Me.IsRechAbschlussPosition = True Then
             Return True
         Else
@@ -694,7 +694,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                         ' = 65, and 10 % gives 71.5. In print mode the result is converted
                         ' into the print currency.
                         BruttoLohnEP = ParentPositionCollection.GetDruckwaehrungsbetrag((StundenBetrag + Lohnminuten * PreisProLohnMinute) * CDbl(IIf(ZuschlagAufLohn, 1 + (ProzentZuAbschlag / 100), 1)), 2, False)
-                        If Me.Zeilentyp = AuftragPositionsarten.Spezialposition Then
+                        If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Spezialposition Then
                             If blnDirektRundung = True Then
 
                                 ' For Spezialposition lines the material price EP * Multi
@@ -728,7 +728,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
                         End If
                         ' Outside print mode, Reparaturen main positions also add their EP *
                         ' Multi as labour.
-                        If (Me.Zeilentyp = AuftragPositionsarten.Spezialposition) OrElse (CType(Me.Zeilentyp, AuftragPositionsarten) = AuftragPositionsarten.ReparaturenHauptposition) Then
+                        If (Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Spezialposition) OrElse (CType(Me.Zeilentyp, evrovanProjektauftrag.AuftragPositionsarten) = evrovanProjektauftrag.AuftragPositionsarten.ReparaturenHauptposition) Then
                             If blnDirektRundung = True Then
                                 BruttoLohnEP = BruttoLohnEP + ParentPositionCollection.Rundung.Runde(ParentPositionCollection.Rundung.Runde(EP * Multi) * (1 + CDbl(IIf(ZuschlagAufLohn, (ProzentZuAbschlag / 100), 0))))
                             Else
@@ -765,7 +765,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
             ' lines, the surcharged material part are removed first. Then the rest is divided
             ' by (1 + surcharge).
             Dim NeuerGemeinaufschlag As Double = Value - SetNachkomma(StundenBetrag * ZuschlagFactor, 2)
-            If Me.Zeilentyp = AuftragPositionsarten.Spezialposition Then
+            If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Spezialposition Then
                 NeuerGemeinaufschlag -= SetNachkomma(EP * Multi, 2) * (1 + ZuschlagFactor)
             End If
 
@@ -823,7 +823,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         Dim ZuschlagFactor As Double = CDbl(IIf(ZuschlagAufLohn, ProzentZuAbschlag / 100, 0))
 
         Dim NeuerGemeinaufschlag As Double = NeuerLohnEP - SetNachkomma(StundenBetrag * ZuschlagFactor, 2)
-        If Me.Zeilentyp = AuftragPositionsarten.Spezialposition Then
+        If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Spezialposition Then
             NeuerGemeinaufschlag -= SetNachkomma(EP * Multi, 2) * (1 + ZuschlagFactor)
 
         End If
@@ -844,7 +844,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         Dim ZuschlagFactor As Double = CDbl(IIf(ZuschlagAufLohn, ProzentZuAbschlag / 100, 0))
 
         Dim NeuerGemeinaufschlag As Double = NeuerLohnEP - SetNachkomma(StundenBetrag * ZuschlagFactor, 2)
-        If Me.Zeilentyp = AuftragPositionsarten.Spezialposition Then
+        If Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Spezialposition Then
             NeuerGemeinaufschlag -= SetNachkomma(EP * Multi, 2) * (1 + ZuschlagFactor)
 
         End If
@@ -882,7 +882,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
 
 
             BruttoLohnEP = SetNachkomma((StundenBetrag + Lohnminuten * PreisProLohnMinute) * CDbl(IIf(ZuschlagAufLohn, 1 + ProzentZuAbschlag / 100, 1)), 4)
-            If (Me.Zeilentyp = AuftragPositionsarten.Spezialposition) Then
+            If (Me.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Spezialposition) Then
 
 
                 BruttoLohnEP += SetNachkomma(EP * Multi, 4) * (1 + CDbl(IIf(ZuschlagAufLohn, ProzentZuAbschlag / 100, 0)))

@@ -253,7 +253,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
         Dim entMerker As String
 
         For Each DelNotiz As clsAuftrag_Positionen_CUEntity In DirectCast(Me.DELNotizen, IEnumerable)
-            Dim merkerVorgaben = From entM In DELNotizenCollection Where entM.ID = DelNotiz.NMG
+            Dim merkerVorgaben = From entM In DELNotizenCollection Where entM.MaterialArt = DelNotiz.MaterialArt
             ' A note whose NMG matches no default ID is skipped without notice. If several
             ' defaults share the ID, the first one's Merker is used. The quantity is always
             ' stored as 1.
@@ -293,7 +293,7 @@ Partial Public MustInherit Class clsBaseAuftragPosition
     ''' </summary>
     Public ReadOnly Property AllowPosDelete() As Boolean
         Get
-            If ZeilenTyp = AuftragPositionsarten.Zwischensumme Then Return False 'z.B. Summe
+            If ZeilenTyp = evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme Then Return False 'z.B. Summe
             If ParentPositionCollection.AllowPosDelete Then
                 If AuftragStatusFürUnterpos = TypAuftragStatus.StatusAuftragBestätigung Then
                     Return (Not AnAufmassAppUebertragen) 'Bestätigter Auftrag keine App Aktivität, aber Positionen in Aufmassbücher

@@ -294,7 +294,7 @@ Public MustInherit Class clsBaseAuftragPositionCollection
 
                 CType(Me, clsPositionCollection).LoadPositionen("", "", False, PosDataTable)
 
-                Dim objlinqPositionen = From Pos As clsBaseAuftragPosition In Items
+                Dim objlinqPositionen = From Pos As clsBaseAuftragPosition In DirectCast(Items, IEnumerable)
                                         Where Not (Pos.Zeilentyp = 110)
                                         Order By Pos.HKZ, Pos.BestellNummer
 
@@ -475,7 +475,7 @@ Public MustInherit Class clsBaseAuftragPositionCollection
         ' parent.Delete runs after SaveDataTableToDB, so the copies are saved before the
         ' originals are removed.
         If tempDeleteList.Count > 0 Then
-            parent.Delete(tempDeleteList)
+            DirectCast(parent, Quatero.Basis.Datentypen.clsBasePositionCollection).Delete(tempDeleteList)
             AfterMovePositionen()
             parent.AfterMovePositionen()
         Else
@@ -526,7 +526,7 @@ Public MustInherit Class clsBaseAuftragPositionCollection
     Public Sub AuftragNeuKalkulieren()
 
         objColHintergrundJobs.Add(1)
-        AuftragNeuKalkulieren(ProjektVorgaben.LeiharbeiterKalkulation)
+        AuftragNeuKalkulieren(evrovanProjektauftrag.ProjektVorgaben.LeiharbeiterKalkulation)
         blnHintergrundJobAktiv = False
     End Sub
 
@@ -585,10 +585,10 @@ Public MustInherit Class clsBaseAuftragPositionCollection
         End If
     End Sub
     Public Overridable Sub AuftragKalkulieren(AllesNeuBerechnen As Boolean)
-        AuftragKalkulieren(AllesNeuBerechnen, False, ProjektVorgaben.LeiharbeiterKalkulation, False)
+        AuftragKalkulieren(AllesNeuBerechnen, False, evrovanProjektauftrag.ProjektVorgaben.LeiharbeiterKalkulation, False)
     End Sub
     Public Overridable Sub AuftragKalkulieren(AllesNeuBerechnen As Boolean, UseTempCopy As Boolean)
-        AuftragKalkulieren(AllesNeuBerechnen, UseTempCopy, ProjektVorgaben.LeiharbeiterKalkulation, False)
+        AuftragKalkulieren(AllesNeuBerechnen, UseTempCopy, evrovanProjektauftrag.ProjektVorgaben.LeiharbeiterKalkulation, False)
     End Sub
     Private blnAuftragWirdKalkuliert As Boolean
     Public Property AuftragWirdKalkuliert As Boolean
@@ -699,7 +699,7 @@ Public MustInherit Class clsBaseAuftragPositionCollection
                     Else
                         ' Multiplikator berücksichtigen
                         ' Mittelwert ermitteln
-                        clsKalkulationDetails.WerteUebertragen(CurMittelwertKalkDetails, objPosToKalk.MittelwertKalkDetails, clsKalkulationDetails.TypKalkWerteUebertragenModus.entnehmen)
+                        clsKalkulationDetails.WerteUebertragen(CurMittelwertKalkDetails, objPosToKalk.MittelwertKalkDetails, clsKalkulationDetails.TypKalkWerteUebertragenModus.GleichSetzen)
                         ' A non-level position adds its average values weighted by its display
                         ' quantity. For example, a value of 12 at quantity 3 adds 36 to every
                         ' position on the chain, from this position up through its ParentPos
@@ -1592,7 +1592,7 @@ L3:
     ''' <summary>
     ''' An index at or beyond Count returns Nothing instead of throwing.
     ''' </summary>
-    Public Overridable Shadows Property Item(I As Integer) As clsBaseAuftragPosition
+    Default Public Overridable Shadows Property Item(I As Integer) As clsBaseAuftragPosition
         Get
             If Count() > I Then
                 Return CType(MyBase.Item(I), clsBaseAuftragPosition)
@@ -1750,7 +1750,7 @@ L3:
 
             If TypeOf Me Is clsPositionCollection Then TryCast(Me, clsPositionCollection).LoadPositionen("", "", False, PosDataTable)
 
-            StrukturdatenAktualisieren()
+            StrukturdatenAktualisieren("")
 
             AfterPositionDelete()
             CheckFremdupdates = blnCheckFremdupdates
@@ -1939,7 +1939,7 @@ L3:
             Dim EVPos As clsBaseAuftragPosition = Item_LfdNummer(EinfügenVorLfdNummer)
             CopyPositionen(PosToCopyCol, EVPos, Kopieroptionen, OZNeuBerechnen)
         Else
-            CopyPositionen(PosToCopyCol, Nothing, Kopieroptionen, OZNeuBerechnen)
+            CopyPositionen(PosToCopyCol, CType(Nothing, clsBaseProjektRegiePosition), Kopieroptionen, OZNeuBerechnen)
 
         End If
     End Sub

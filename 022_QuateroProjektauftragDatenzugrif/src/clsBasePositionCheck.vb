@@ -68,43 +68,43 @@ Public Class clsPositionCheck
     End Property
 
     Public Function ZeilenTyp_Textbaustein() As Boolean
-        Return intAktZeilentyp = evrovanProjektauftrag.TypZeilentyp.CTextbaustein
+        Return intAktZeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Textbaustein
     End Function
 
     Public Function ZeilenTyp_Stundenlohn() As Boolean
-        Return intAktZeilentyp = evrovanProjektauftrag.TypZeilentyp.CStundenlohn
+        Return intAktZeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_StundenLohn
     End Function
 
     Public Function ZeilenTyp_Zwischensumme() As Boolean
-        Return intAktZeilentyp = evrovanProjektauftrag.TypZeilentyp.CZwischensumme
+        Return intAktZeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme
     End Function
 
     Public Function ZeilenTyp_Zuschlag() As Boolean
-        Return intAktZeilentyp = evrovanProjektauftrag.TypZeilentyp.CZuschlag
+        Return intAktZeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Zuschlag
     End Function
 
     Public Function ZeilenTyp_EUR_Zuschlag() As Boolean
-        Return intAktZeilentyp = evrovanProjektauftrag.TypZeilentyp.CEURZuschlag
+        Return intAktZeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_EUR_Zuschlag
     End Function
 
     Public Function ZeilenTyp_Leerzeile() As Boolean
-        Return intAktZeilentyp = evrovanProjektauftrag.TypZeilentyp.CLeerzeile
+        Return intAktZeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Leerzeilen
     End Function
 
     Public Function ZeilenTyp_Seitenumbruch() As Boolean
-        Return intAktZeilentyp = evrovanProjektauftrag.TypZeilentyp.CSeitenumbruch
+        Return intAktZeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Seitenvorschub
     End Function
 
     Public Function ZeilenTyp_Sonderleistung() As Boolean
-        Return intAktZeilentyp = evrovanProjektauftrag.TypZeilentyp.CTextbausteinSonderLeistung
+        Return intAktZeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Fremdleistung
     End Function
 
     Public Function ZeilenTyp_Position() As Boolean
-        Return intAktZeilentyp = evrovanProjektauftrag.TypZeilentyp.CMaterial
+        Return intAktZeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Pos
     End Function
 
     Public Function ZeilenTyp_Hierarchiestufe() As Boolean
-        Return HierarchieHöher(intAktZeilentyp, evrovanProjektauftrag.TypZeilentyp.CMaterial)
+        Return HierarchieHöher(intAktZeilentyp, evrovanProjektauftrag.AuftragPositionsarten.Z_Pos)
     End Function
 
     Public Function GetZeilenTyp() As Short
@@ -138,7 +138,7 @@ Public Class clsPositionCheck
         If PaketAnfang() Then
             strParentLfdNummer(cIdxPaket) = LfdNummer
         Else
-            If HierarchieHöher(ZeilenTyp, evrovanProjektauftrag.TypZeilentyp.CMaterial) Then
+            If HierarchieHöher(ZeilenTyp, evrovanProjektauftrag.AuftragPositionsarten.Z_Pos) Then
                 objColHStufen.Add(New clsPositionCheckHInfo(intAktLevel, AktAlternativ(), AktEventual(), LfdNummer))
             End If
         End If

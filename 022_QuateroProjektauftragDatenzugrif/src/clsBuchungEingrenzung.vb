@@ -363,7 +363,7 @@ Partial Public Class clsBuchungEingrenzung
                    ByVal SonstKey As String, ByVal NurListeLaden As Boolean)
         ' Projektauftrag is assigned only after the chained constructor. SetAuftrag therefore runs
         ' with Projektauftrag Nothing and builds GewählteNACHTRKZ from ProgID and AuftragNr.
-        Me.New(SqlConnect.GetSqlCon, Globals.ProgID, P.AuftragNr, AuftragStatus, SonstKey, P.MehrereAngeboteMöglich, NurListeLaden)
+        Me.New(SqlConnect.GetSqlCon, App.Globals.ProgID, P.AuftragNr, AuftragStatus, SonstKey, P.MehrereAngeboteMöglich, NurListeLaden)
         Me.Projektauftrag = P
     End Sub
 

@@ -79,7 +79,7 @@ Public Class clsErPLabelVerarbeitung
               AddAnzupassenderArtikel(AuftragsPos.HKZ, AuftragsPos.BestellNummer, DirectCast(AuftragsPos.Heatinglabel, clsHeatinglabel_Positionsdaten))
             End If
           Else
-            Dim Unterposition As clsUnterposition = DirectCast(AuftragsPos.Unterpositionen.Item_LfdZaehler(CInt(objRowHLDetails.UnterPosReferenznummer)), clsUnterposition)
+            Dim Unterposition As clsUnterposition = DirectCast(CType(AuftragsPos.Unterpositionen, clsUnterpositionCollection).Item_LfdZaehler(CInt(objRowHLDetails.UnterPosReferenznummer)), clsUnterposition)
             If Unterposition IsNot Nothing Then
               With Unterposition.Heatinglabel
                 .GTIN = objRowHLDetails.GTIN

@@ -350,8 +350,8 @@ Public Class clsGutschriftModel
             ' and the positions for the old number are already loaded. Positions that are not
             ' loaded are not touched here.
             If objR.GutschriftNr <> "" AndAlso value <> "" Then
-                LogProjekt(Projektauftrag.AuftragNr, TypAuftragStatus.StatusGutschrift, objR.GutschriftNr, "Änderung GutschriftNr=>" & value)
-                If Projektauftrag.PositionenZuStatusLoaded(TypAuftragStatus.StatusGutschrift, objR.GutschriftNr) Then
+                DBConnect.LogProjekt(Projektauftrag.AuftragNr, TypAuftragStatus.StatusGutschrift, objR.GutschriftNr, "Änderung GutschriftNr=>" & value)
+                If Projektauftrag.PositionenZuStatusLoaded(TypAuftragStatus.StatusGutschrift, objR.GutschriftNr, Nothing, False) Then
                     Dim objColl As clsPositionCollection = Projektauftrag.PositionenZuStatus(TypAuftragStatus.StatusGutschrift, objR.GutschriftNr, True)
                     For Each objPos As clsAuftragPosition In objColl.Items
                         objPos.SonstKey = value
@@ -479,7 +479,7 @@ Public Class clsGutschriftModel
     Public Sub New(ByVal ParentPJ As clsProjektauftrag, ByVal R As Auftrag_GutschriftenRow)
         objProjektauftrag = ParentPJ
         objR = R
-        evrovanProjektauftragSonstigeDaten.AuftragLoadSonstigeDaten(Projektauftrag.AuftragNr, evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.Sachbearbeiter, strSachbearbeiter, Row.GutschriftNr, clsProjektauftrag.TypAuftragStatus.StatusGutschrift)
+        evrovanProjektauftragSonstigeDaten.AuftragLoadSonstigeDaten(Projektauftrag.AuftragNr, evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.Sachbearbeiter, strSachbearbeiter, Row.GutschriftNr, evrovanProjektauftrag.TypAuftragStatus.StatusGutschrift)
         AddHandler objProjektauftrag.SonstKeyChanged, AddressOf HandlePJ_SonstKeyChanged
     End Sub
 
@@ -514,15 +514,15 @@ Public Class clsGutschriftModel
     ''' </summary>
     Public Sub AddToXRechnungMeldungen(ByVal L As List(Of clsPositionFehlerWarnung))
         If LeitwegID = "" Then
-            L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.LeitwegID, "LeitwegID fehlt"))
+            L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.LeitwegIDFehlt, "LeitwegID fehlt"))
         End If
         If Adresse1.LKZGueltig = False Then
-            L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.Absender_Telefon, "Ungültiges Länderkennzeichen angegeben '" & Adresse1.Land & "'"))
+            L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.EigeneTelefonNrFehlt, "Ungültiges Länderkennzeichen angegeben '" & Adresse1.Land & "'"))
         End If
         ' Whether the clerk must be set on this credit note or on the order depends on the
         ' per-status clerk setting.
         If (Projektauftrag.ProjektRegieVorgaben.AUFTR_SachbearbProStatus = True AndAlso Sachbearbeiter = "") OrElse (Projektauftrag.ProjektRegieVorgaben.AUFTR_SachbearbProStatus = False AndAlso Projektauftrag.Sachbearbeiter = "") Then
-            L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.SachbearbeiterNichtAngegeben, "Sachbearbeiter muß angegeben werden"))
+            L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.SachbearbeiterFehlerhaft, "Sachbearbeiter muß angegeben werden"))
         Else
             ' With no matching address record, a prefix search on the name in address group 4
             ' decides between an ambiguous match and no match. After that, phone and email
@@ -532,20 +532,20 @@ Public Class clsGutschriftModel
                     ' The trailing % makes this a prefix match, so "Mey" also finds "Meyer".
                     Dim dt As AdressenDataTable = ta.GetDataByGruppe_LikeSuchname(4, Sachbearbeiter & "%")
                     If dt.Rows.Count > 1 Then
-                        If Firmendaten.Telefon = "" Then L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.SachbearbeiterNichtAngegeben, "Sachbearbeiter kann {0} Personal zugeordnet werden".Replace("{0}", "nicht eindeutig einem")))
+                        If Firmendaten.Telefon = "" Then L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.SachbearbeiterFehlerhaft, "Sachbearbeiter kann {0} Personal zugeordnet werden".Replace("{0}", "nicht eindeutig einem")))
                     Else
-                        L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.SachbearbeiterNichtAngegeben, "Sachbearbeiter kann {0} Personal zugeordnet werden".Replace("{0}", "keinem")))
+                        L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.SachbearbeiterFehlerhaft, "Sachbearbeiter kann {0} Personal zugeordnet werden".Replace("{0}", "keinem")))
                     End If
                 End Using
                 If Firmendaten.Telefon = "" Then
-                    L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.Absender_Telefon, "In den Firmendaten wurde keine {0} angegeben".Replace("{0}", "Telefonnummer")))
+                    L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.EigeneTelefonNrFehlt, "In den Firmendaten wurde keine {0} angegeben".Replace("{0}", "Telefonnummer")))
                 Else
-                    L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.Absender_Telefon, "Telefonnummer der Firmendaten wird verwendet " & Firmendaten.Telefon))
+                    L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.EigeneTelefonNrFehlt, "Telefonnummer der Firmendaten wird verwendet " & Firmendaten.Telefon))
                 End If
                 If Firmendaten.eMail = "" Then
-                    L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.Absender_eMail, "In den Firmendaten wurde keine {0} angegeben".Replace("{0}", "eMail")))
+                    L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.eMailAbsenderFehlt, "In den Firmendaten wurde keine {0} angegeben".Replace("{0}", "eMail")))
                 Else
-                    L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.Absender_eMail, "eMail der Firmendaten wird verwendet " & Firmendaten.eMail))
+                    L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.eMailAbsenderFehlt, "eMail der Firmendaten wird verwendet " & Firmendaten.eMail))
                 End If
             Else
                 ' With an address record, only the fields missing on the clerk fall back to
@@ -553,16 +553,16 @@ Public Class clsGutschriftModel
                 ' well.
                 If AuswahlSachbearbeiter.Telefon = "" Then
                     If Firmendaten.Telefon = "" Then
-                        L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.Absender_Telefon, "In den Firmendaten wurde keine {0} angegeben".Replace("{0}", "Telefonnummer")))
+                        L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.EigeneTelefonNrFehlt, "In den Firmendaten wurde keine {0} angegeben".Replace("{0}", "Telefonnummer")))
                     Else
-                        L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.Absender_Telefon, "Telefonnummer der Firmendaten wird verwendet " & Firmendaten.Telefon))
+                        L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.EigeneTelefonNrFehlt, "Telefonnummer der Firmendaten wird verwendet " & Firmendaten.Telefon))
                     End If
                 End If
                 If AuswahlSachbearbeiter.eMail = "" Then
                     If Firmendaten.eMail = "" Then
-                        L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.Absender_eMail, "In den Firmendaten wurde keine {0} angegeben".Replace("{0}", "eMail")))
+                        L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Fehler, clsPositionFehlerWarnung.Fehlernummern.eMailAbsenderFehlt, "In den Firmendaten wurde keine {0} angegeben".Replace("{0}", "eMail")))
                     Else
-                        L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.Absender_eMail, "eMail der Firmendaten wird verwendet " & Firmendaten.eMail))
+                        L.Add(New clsPositionFehlerWarnung(Me, clsPositionFehlerWarnung.TypArt.Warnung, clsPositionFehlerWarnung.Fehlernummern.eMailAbsenderFehlt, "eMail der Firmendaten wird verwendet " & Firmendaten.eMail))
                     End If
                 End If
             End If

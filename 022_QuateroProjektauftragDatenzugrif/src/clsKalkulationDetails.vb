@@ -51,7 +51,7 @@ Public Class clsKalkulationDetails
     ''' amounts go to the _FIX columns or the normal ones. The shared fields above them are written
     ''' in both cases. Keep both column sets in step with the constructor that takes FixWerte.
     ''' </summary>
-    Public Sub SaveToKalkErgebnisse(MengeAusAufmass As Boolean, IsFixAnteil As Boolean)
+    Public Sub SaveToKalkErgebnisse(MengeAusAufmass As Boolean, Optional IsFixAnteil As Boolean = False)
         Dim KalkergAdapt As New tblAuftrag_Kalkulations_ErgebnisseTableAdapters.Auftrag_Kalkulations_ErgebnisseTableAdapter
         Dim aErg As tblAuftrag_Kalkulations_Ergebnisse.Auftrag_Kalkulations_ErgebnisseDataTable
         Dim strSonstKey As String
@@ -494,7 +494,7 @@ Public Class clsKalkulationDetails
             If W1.ParentPos IsNot Nothing AndAlso W1.ParentPos.OhneBerechnung = True Then
                 'Kein Rundungsausgleich; sonst würden die Ursprungswerte auch modifiziert
             Else
-                clsRundung.RundungsdifferenzAusgleichen(clsRundung.TypRundungsvariante.Euro,
+                clsRundung.RundungsdifferenzAusgleichen(clsRundung.TypRundungsvariante.ErstRundenDannSummieren,
                                              .Material, 2, .MaterialEK, .MaterialAufschlag, .MaterialZuschlag, .MaterialAbschlag)
             End If
 
@@ -513,7 +513,7 @@ Public Class clsKalkulationDetails
             If W1.ParentPos IsNot Nothing AndAlso W1.ParentPos.OhneBerechnung = True Then
                 'Kein Rundungsausgleich; sonst würden die Ursprungswerte auch modifiziert
             Else
-                clsRundung.RundungsdifferenzAusgleichen(clsRundung.TypRundungsvariante.Euro, _
+                clsRundung.RundungsdifferenzAusgleichen(clsRundung.TypRundungsvariante.ErstRundenDannSummieren, _
                                                 .Lohn, 2, .LohnEK, .LohnAufschlag, .LohnZuschlag, .LohnAbschlag)
             End If
 
@@ -817,7 +817,7 @@ Public Class clsKalkulationDetails
                     ' package end marker.
                     While Not AktPos Is Nothing AndAlso (AktPos.HierarchieKleiner(ParentPos) OrElse ParentPos.IsPaketAnfang)
                         ' Total-price rows are only changed when they are fixed-price.
-                        If AktPos.Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Gesamtpreiskalkulation Or AktPos.Fixpreis Then
+                        If AktPos.Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Gesamtkalkulation Or AktPos.Fixpreis Then
                             ' Positions with sub-positions are only changed when sub-positions are
                             ' calculated themselves, as set by AUFTR_UPosKalk.
                             If Not AktPos.HatUnterPos OrElse clsProjektauftrag.GlobaleVorgaben.AUFTR_UPosKalk Then
@@ -1321,7 +1321,7 @@ Public Class clsKalkulationDetails
             Dim dblMWSt As Double
             ' Tax is only computed on rows of type Gesamtpreiskalkulation that have KalkDetails,
             ' and only when the order's MWST is neither 3 nor 4. Every other case returns 0.
-            If ParentPos IsNot Nothing AndAlso ParentPos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Gesamtpreiskalkulation AndAlso ParentPos.KalkDetails IsNot Nothing AndAlso ParentPos.Projektauftrag.MWST <> 3 AndAlso ParentPos.Projektauftrag.MWST <> 4 Then
+            If ParentPos IsNot Nothing AndAlso ParentPos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Gesamtkalkulation AndAlso ParentPos.KalkDetails IsNot Nothing AndAlso ParentPos.Projektauftrag.MWST <> 3 AndAlso ParentPos.Projektauftrag.MWST <> 4 Then
                 Dim PosCol As clsPositionCollection = TryCast(ParentPos.ParentPositionCollection, clsPositionCollection)
                 If clsProjektauftrag.GlobaleVorgaben.MehrereMWSTSaetzeMoeglich Then
                     If ParentPos.IsHierarchiestufe OrElse ParentPos.IsPaketAnfang OrElse ParentPos.HatUnterPos Then
@@ -1387,7 +1387,7 @@ Public Class clsKalkulationDetails
         Get
             ' Without ParentPos this is never a Gesamtkalkulation, so all actual values stay 0.
             If ParentPos IsNot Nothing Then
-                Return ParentPos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Gesamtpreiskalkulation
+                Return ParentPos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Gesamtkalkulation
             End If
             Return False
         End Get

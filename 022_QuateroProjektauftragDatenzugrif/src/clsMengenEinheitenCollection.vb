@@ -11,7 +11,7 @@ Public Class clsMengenEinheitenCollection
     ''' Add raises its own collection-change notification.
     ''' </summary>
     Public Sub Reload()
-        Dim Ad As MengenEinheitenTableAdapter = New MengenEinheitenTableAdapter()
+        Dim Ad As Quatero.Basis.DataSets.tblMengeneinheitenTableAdapters.MengenEinheitenTableAdapter = New Quatero.Basis.DataSets.tblMengeneinheitenTableAdapters.MengenEinheitenTableAdapter()
         Dim Data As tblMengenEinheiten.MengenEinheitenDataTable = Ad.GetData()
         Me.Clear()
         For Each Row As tblMengenEinheiten.MengenEinheitenRow In Data.Rows

@@ -242,11 +242,11 @@ Partial Public Class clsPositionCollection
         Select Case AuftragStatus
             Case TypAuftragStatus.MinStatus,
                  TypAuftragStatus.StatusAngebot
-                objDateilinksTable = objAdapter.GetDataByAuftragNr_Status(Me.AuftragNr, TypDokumentenArt.Angebotsposition)
+                objDateilinksTable = objAdapter.GetDataByAuftragNr_Status(Me.AuftragNr, TypAuftragStatus.StatusAngebot)
             Case TypAuftragStatus.StatusMaterialBedarf,
                  TypAuftragStatus.StatusAuftragBestätigung,
                  TypAuftragStatus.StatusSchlußRechnung
-                objDateilinksTable = objAdapter.GetDataByAuftragNr_Status(Me.AuftragNr, TypDokumentenArt.Auftragsposition)
+                objDateilinksTable = objAdapter.GetDataByAuftragNr_Status(Me.AuftragNr, TypAuftragStatus.StatusAuftragBestätigung)
             Case TypAuftragStatus.StatusLieferschein,
                  TypAuftragStatus.StatusAbschlagRechnung,
                  TypAuftragStatus.StatusGutschrift
@@ -275,7 +275,7 @@ Partial Public Class clsPositionCollection
         ' A position without a number, or a new record, is numbered from the collection count read
         ' after the base Append. If that count includes E and the numbers run 1 to n, this is the
         ' next free number. For example, five items plus E gives FormatLfdNummer(6).
-        If CType(E, clsBasePosition).LfdNummer = "" OrElse CType(E, clsBasePosition).NeuerDatensatz Then   ' Neue Position
+        If CType(E, clsBasePosition).LfdNummer = "" OrElse CType(E, clsBaseAuftragPosition).NeuerDatensatz Then   ' Neue Position
             CType(E, clsBasePosition).LfdNummer = evrovanProjektauftrag.FormatLfdNummer(MyBase.Count)
             E.LfdZaehler = E.Projektauftrag.GetNeuenLfdZähler()
             ' The OZ is not set while data is being reloaded.

@@ -36,7 +36,7 @@ Partial Public Class clsPositionCollection
             ' positions, but the tables below are still written.
             Try  'Positionen speichern KEINE CHANGES in Position selbst oder RowCollections durchführen
                 For Each objPos As clsAuftragPosition In Items
-                    If AllowEdit AndAlso (objPos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Zwischensumme OrElse objPos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Konstrukt) Then
+                    If AllowEdit AndAlso (objPos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme OrElse objPos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Konstrukt) Then
                         Try
                             ' Subtotal and construct rows keep the sequence numbers of their
                             ' from/to positions. They are synced before writing, and an error such

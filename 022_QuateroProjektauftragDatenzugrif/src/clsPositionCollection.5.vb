@@ -262,7 +262,7 @@ Partial Public Class clsPositionCollection : Inherits clsBaseAuftragPositionColl
                 ' Von/Bis references of hour and material rows that point at a copied source
                 ' are redirected to its copy. References to positions that were not copied
                 ' stay unchanged.
-                If NextPos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Regiestunden OrElse NextPos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Material Then
+                If NextPos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_StundenLohn OrElse NextPos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Material Then
                     For j = 1 To KopierPosArrayLfdNr.Count
                         Dim PositionPairArray As Object = KopierPosArrayLfdNr(j)
                         PosToCopy = CType(PositionPairArray(0), clsBasePosition)

@@ -434,7 +434,7 @@ Partial Public Class clsPositionCollection
                  Append(newPos)
 
                Else
-                 Insert(newPos, datPos.NextPosition)
+                 Insert({newPos}, datPos.NextPosition)
                End If
 
 
@@ -516,7 +516,7 @@ Partial Public Class clsPositionCollection
      Dim UGS As New ArtikelUGS_Verarbeiten
 
 
-     UGS.LeseArt = LeseArt.PosAnUGLesen
+     UGS.LeseArt = LeseArt.Erster
      UGS.opt_Sortierung = "Sortierung"
      UGS.UnterArtikelLesen = True
 
@@ -562,7 +562,7 @@ Partial Public Class clsPositionCollection
 
        ' The first Lesen call reads with PosAnUGLesen. Every further call in the loop uses
        ' UPosAnUPosLesen.
-       UGS.LeseArt = LeseArt.UPosAnUPosLesen
+       UGS.LeseArt = LeseArt.Naechster
 
 
        Do
@@ -662,7 +662,7 @@ Partial Public Class clsPositionCollection
    ''' <returns>Die Collection</returns>
    Public Shared Shadows Function ArtikelUGS_ToCollection(PCol As clsBaseAuftragPositionCollection, Optional ArtikelUGS_LangtextVonArtikelLesen As Boolean = True, Optional ArtikelUGSID As List(Of Integer) = Nothing) As Collection
 
-     Return Global.Quatero.ProjektRegieauftrag.Basis.clsBasePositionCollection.ArtikelUGS_ToCollection(ArtikelSuche.AufrufModul.Auftrag, PCol, ArtikelUGS_LangtextVonArtikelLesen, ArtikelUGSID)
+     Return Global.Quatero.ProjektRegieauftrag.Basis.clsBasePositionCollection.ArtikelUGS_ToCollection(ArtikelSuche.AufrufModul.Projekt, PCol, ArtikelUGS_LangtextVonArtikelLesen, ArtikelUGSID)
 
    End Function
 
@@ -726,7 +726,7 @@ Partial Public Class clsPositionCollection
                    ' other changed or newly added row ends the whole check, so a row still being
                    ' edited is not refreshed over the user's input. The timer keeps running and
                    ' the next tick tries again.
-                   If P.DataRow.RowState = DataRowState.Modified AndAlso (P.Zeilentyp = Basis.evrovanProjektauftrag.AuftragPositionsarten.Position OrElse P.Zeilentyp = Basis.evrovanProjektauftrag.AuftragPositionsarten.Text) AndAlso AllowEdit Then
+                   If P.DataRow.RowState = DataRowState.Modified AndAlso (P.Zeilentyp = Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Pos OrElse P.Zeilentyp = Basis.evrovanProjektauftrag.AuftragPositionsarten.Z_Textbaustein) AndAlso AllowEdit Then
 
                      P.SaveChanges()
 

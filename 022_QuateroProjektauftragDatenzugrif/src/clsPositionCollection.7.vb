@@ -142,7 +142,7 @@ Partial Public Class clsPositionCollection
                             New evrovanGOBD.clsGOBDExportField("Kurz2"),
                             New evrovanGOBD.clsGOBDExportField("Kurz3"),
                             New evrovanGOBD.clsGOBDExportField("GoBDDruckEP", "DruckEP"),
-                            New evrovanGOBD.clsGOBDExportField("GoBDDruckGP", "DruckGP", "SumGP" & IIf(AuftragStatusFürUnterpos = evrovanProjektauftrag.TypAuftragStatus.StatusLieferschein, "LS", "GS"))}
+                            New evrovanGOBD.clsGOBDExportField("GoBDDruckGP", "DruckGP", "SumGP" & If(AuftragStatusFürUnterpos = evrovanProjektauftrag.TypAuftragStatus.StatusLieferschein, "LS", "GS"))}
                 Case evrovanProjektauftrag.TypAuftragStatus.StatusAbschlagRechnung
                     Dim strDruckGesamtpreis As String = "SumGPAB"
                     Return {New evrovanGOBD.clsGOBDExportField("AuftragNr"),

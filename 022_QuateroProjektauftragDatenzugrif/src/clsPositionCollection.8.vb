@@ -381,7 +381,7 @@ Partial Public Class clsPositionCollection
 
     ' This counts only positions with a measured quantity whose Zeilentyp is 0, lies strictly
     ' between Hierarchiestufe and EndTitelSumme, or equals PaketEnde.
-    Dim ds As DataSet = Quatero.Basis.Datenbank.SqlConnect.OpenDataset(evrovanProjektauftrag.AB_GetPositionenSourceSQL(AuftragNr, AuftragStatus, SonstKey, "AuftragNr", " AND MengeAufmass<>0 AND (Zeilentyp=0 OR (Zeilentyp>" & CInt(evrovanProjektauftrag.TypZeilenTyp.Hierarchiestufe).ToString & " AND Zeilentyp<" & CInt(evrovanProjektauftrag.TypZeilenTyp.EndTitelSumme).ToString & " OR Zeilentyp=" & CInt(evrovanProjektauftrag.TypZeilenTyp.PaketEnde).ToString & "))", "", "", True))
+    Dim ds As DataSet = Quatero.Basis.Datenbank.SqlConnect.OpenDataset(evrovanProjektauftrag.AB_GetPositionenSourceSQL(AuftragNr, AuftragStatus, SonstKey, "AuftragNr", " AND MengeAufmass<>0 AND (Zeilentyp=0 OR (Zeilentyp>" & CInt(evrovanProjektauftrag.AuftragPositionsarten.Z_MaxHierarchiestufe).ToString & " AND Zeilentyp<" & CInt(evrovanProjektauftrag.AuftragPositionsarten.Z_ZwischenSumme).ToString & " OR Zeilentyp=" & CInt(evrovanProjektauftrag.AuftragPositionsarten.PaketEnde).ToString & "))", "", "", True))
     If ds.Tables(0).Rows.Count > 0 Then
       Return True
     End If

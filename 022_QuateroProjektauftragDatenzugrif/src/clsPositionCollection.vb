@@ -157,7 +157,7 @@ Partial Public Class clsPositionCollection
             objCol.Add(objPos)
             For Each P As clsAuftragPosition In Projektauftrag.PositionenZuStatus(TypAuftragStatus.StatusLieferschein, objL.LieferscheinNr, False).Items
                 ' Offer end rows are not copied with the delivery note positions.
-                If Not (P.Zeilentyp = AuftragPositionsarten.Angebotsende) Then
+                If Not (P.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Angebotsende) Then
                     objPos = CreatePosition(False)
                     objPos.CopyFrom(P)
                     objCol.Add(objPos)
@@ -168,7 +168,7 @@ Partial Public Class clsPositionCollection
         If objCol.Count > 0 Then
             ' Nothing is inserted in front of an offer end row; the block goes before the position
             ' after it instead.
-            If EinfügenVor IsNot Nothing AndAlso EinfügenVor.Zeilentyp = AuftragPositionsarten.Angebotsende Then
+            If EinfügenVor IsNot Nothing AndAlso EinfügenVor.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Angebotsende Then
                 CopyPositionen(objCol, EinfügenVor.NextPosition)
             Else
                 CopyPositionen(objCol, EinfügenVor)
@@ -222,7 +222,7 @@ Partial Public Class clsPositionCollection
         Dim objBisPos As clsAuftragPosition = Nothing
 
         For Each objAngebotPos In AngebotPosCol.Items
-            If objAngebotPos.Zeilentyp <> AuftragPositionsarten.Angebotsende Then
+            If objAngebotPos.Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Angebotsende Then
                 If objAngebotPos.In_Auftrag_Positionen_gemovt OrElse FindAngebotVorgängerInAuftrag(AuftragPosCol, objAngebotPos) IsNot Nothing Then
                     If objColEinfügen.Count > 0 Then
                         objBisPos = objAngebotPos.NextPosition
@@ -278,7 +278,7 @@ Partial Public Class clsPositionCollection
             ' VB Collection is 1-based, so index 1 is the first pending position and index Count
             ' is the last.
             objAngebotPos = objColEinfügen(1)  'Vorgängerpos vor einzufügender Position
-            If Not objAngebotPos.PrevPosition Is Nothing AndAlso objAngebotPos.PrevPosition.Zeilentyp <> AuftragPositionsarten.Angebotsende Then
+            If Not objAngebotPos.PrevPosition Is Nothing AndAlso CType(objAngebotPos.PrevPosition, clsBaseAuftragPosition).Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Angebotsende Then
 
                 objAuftragPos = FindAngebotVorgängerInAuftrag(AuftragPosCol, objAngebotPos.PrevPosition)
                 If Not objAuftragPos Is Nothing Then
@@ -286,7 +286,7 @@ Partial Public Class clsPositionCollection
                         If Not objAuftragPos.NextPosition Is Nothing Then
                             AuftragPosCol.CopyPositionen(objColEinfügen, objAuftragPos.NextPosition, True, CType(3051, TypPositionKopieroptionen), True)
                         Else
-                            AuftragPosCol.CopyPositionen(objColEinfügen, "999999", True, CType(3051, TypPositionKopieroptionen), True, False)
+                            AuftragPosCol.CopyPositionen(objColEinfügen, AuftragPosCol.Item_LfdNummer("999999"), True, CType(3051, TypPositionKopieroptionen), True)
                         End If
                     End If
                     objColEinfügen.Clear()
@@ -538,7 +538,7 @@ Partial Public Class clsPositionCollection
 
     Protected Overrides Function ValidForSelected1(P As clsBaseProjektRegiePosition) As Boolean
         ' Offer end rows can never be selected.
-        Return Not (CType(P, clsAuftragPosition).Zeilentyp = AuftragPositionsarten.Angebotsende)
+        Return Not (CType(P, clsAuftragPosition).Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Angebotsende)
     End Function
 
 End Class

@@ -41,7 +41,7 @@ Public Class clsPositionDateilink
                 If intFileExist = -1 Then
                     intFileExist = -2
                     Dim thrFileExist As New Threading.Thread(Sub()
-                                                                If File.Exists(ProgPfad.GetDateinameAllgemein(Me.Dateiname)) Then
+                                                                If File.Exists(App.ProgPfad.GetDateinameAllgemein(Me.Dateiname)) Then
                                                                     intFileExist = 1
                                                                 Else
                                                                     intFileExist = 0
@@ -66,7 +66,7 @@ Public Class clsPositionDateilink
     Public ReadOnly Property FileLen As Long
         Get
             If FileExists Then
-                Return FileSystem.FileLen(ProgPfad.GetDateinameAllgemein(Me.Dateiname))
+                Return FileSystem.FileLen(App.ProgPfad.GetDateinameAllgemein(Me.Dateiname))
             Else
                 ' A missing file and a check still running both give 0.
                 Return 0
@@ -76,7 +76,7 @@ Public Class clsPositionDateilink
     Public ReadOnly Property FileDateTime As DateTime
         Get
             If FileExists Then
-                Return FileSystem.FileDateTime(ProgPfad.GetDateinameAllgemein(Me.Dateiname))
+                Return FileSystem.FileDateTime(App.ProgPfad.GetDateinameAllgemein(Me.Dateiname))
             Else
                 ' Nothing here is DateTime.MinValue.
                 Return Nothing
@@ -110,7 +110,7 @@ Public Class clsPositionDateilink
             ' FileInfo is kept and not built again.
             If FileExists Then
                 If objFileInfo Is Nothing Then
-                    objFileInfo = New System.IO.FileInfo(ProgPfad.GetDateinameAllgemein(Me.Dateiname))
+                    objFileInfo = New System.IO.FileInfo(App.ProgPfad.GetDateinameAllgemein(Me.Dateiname))
                 End If
             End If
             Return objFileInfo
@@ -307,7 +307,7 @@ Public Class clsPositionDateilink
                 Return intBildTyp
             Else
                 ' A DBNull in the row is read as 0.
-                Return NZ(objRow.Item("BildTyp"), 0)
+                Return UtilInt.NZ(objRow.Item("BildTyp"), 0)
             End If
         End Get
         Set(ByVal value As Integer)
@@ -324,7 +324,7 @@ Public Class clsPositionDateilink
             If objRow Is Nothing OrElse ValidRow() = False Then
                 Return shtDateitypID
             Else
-                Return CShort(NZ(objRow.Item("DateitypID"), 0))
+                Return CShort(UtilInt.NZ(objRow.Item("DateitypID"), 0))
             End If
         End Get
         Set(ByVal value As Short)
@@ -341,7 +341,7 @@ Public Class clsPositionDateilink
             If objRow Is Nothing OrElse ValidRow() = False Then
                 Return shtReihenfolge
             Else
-                Return CShort(NZ(objRow.Item("Reihenfolge"), 0))
+                Return CShort(UtilInt.NZ(objRow.Item("Reihenfolge"), 0))
             End If
         End Get
         Set(ByVal value As Short)

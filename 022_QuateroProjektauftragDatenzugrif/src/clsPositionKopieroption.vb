@@ -74,17 +74,17 @@ Public Class clsPositionKopieroption
         Get
             ' True when the AND with the flag is nonzero. The other flag properties below
             ' follow this same pattern.
-            Return CBool(intKopieroption And ProjektRegieGlobals.TypPositionKopieroptionen.ZuschlagGruppe)
+            Return CBool(intKopieroption And ProjektRegieGlobals.TypPositionKopieroptionen.ZuGrKopieren)
         End Get
         Set(ByVal value As Boolean)
             If value Then
-                intKopieroption = CType(intKopieroption Or ProjektRegieGlobals.TypPositionKopieroptionen.ZuschlagGruppe, ProjektRegieGlobals.TypPositionKopieroptionen)
+                intKopieroption = CType(intKopieroption Or ProjektRegieGlobals.TypPositionKopieroptionen.ZuGrKopieren, ProjektRegieGlobals.TypPositionKopieroptionen)
             Else
                 ' The flag is removed by subtraction, so the guard keeps it from running when
                 ' the flag is absent. Subtracting an unset bit would alter other bits, e.g.
                 ' combination 4 minus flag 2 gives 2, clearing 4 and setting 2.
                 If ZuschlagGruppeKopieren Then
-                    intKopieroption -= ProjektRegieGlobals.TypPositionKopieroptionen.ZuschlagGruppe
+                    intKopieroption -= ProjektRegieGlobals.TypPositionKopieroptionen.ZuGrKopieren
                 End If
             End If
             ' Only this property's name is raised; bindings on Kopieroption receive no
@@ -95,14 +95,14 @@ Public Class clsPositionKopieroption
 
     Public Property MultiVonQuelleKopieren As Boolean
         Get
-            Return CBool(intKopieroption And ProjektRegieGlobals.TypPositionKopieroptionen.Multi)
+            Return CBool(intKopieroption And ProjektRegieGlobals.TypPositionKopieroptionen.MultiVonQuelleKopieren)
         End Get
         Set(ByVal value As Boolean)
             If value Then
-                intKopieroption = CType(intKopieroption Or ProjektRegieGlobals.TypPositionKopieroptionen.Multi, ProjektRegieGlobals.TypPositionKopieroptionen)
+                intKopieroption = CType(intKopieroption Or ProjektRegieGlobals.TypPositionKopieroptionen.MultiVonQuelleKopieren, ProjektRegieGlobals.TypPositionKopieroptionen)
             Else
                 If MultiVonQuelleKopieren Then
-                    intKopieroption -= ProjektRegieGlobals.TypPositionKopieroptionen.Multi
+                    intKopieroption -= ProjektRegieGlobals.TypPositionKopieroptionen.MultiVonQuelleKopieren
                 End If
             End If
             PropertyChanged("MultiVonQuelleKopieren")
@@ -111,14 +111,14 @@ Public Class clsPositionKopieroption
 
     Public Property PreisProLohnminKopieren As Boolean
         Get
-            Return CBool(intKopieroption And ProjektRegieGlobals.TypPositionKopieroptionen.LohnPreisproMin)
+            Return CBool(intKopieroption And ProjektRegieGlobals.TypPositionKopieroptionen.PreisProLohnminKopieren)
         End Get
         Set(ByVal value As Boolean)
             If value Then
-                intKopieroption = CType(intKopieroption Or ProjektRegieGlobals.TypPositionKopieroptionen.LohnPreisproMin, ProjektRegieGlobals.TypPositionKopieroptionen)
+                intKopieroption = CType(intKopieroption Or ProjektRegieGlobals.TypPositionKopieroptionen.PreisProLohnminKopieren, ProjektRegieGlobals.TypPositionKopieroptionen)
             Else
                 If PreisProLohnminKopieren Then
-                    intKopieroption -= ProjektRegieGlobals.TypPositionKopieroptionen.LohnPreisproMin
+                    intKopieroption -= ProjektRegieGlobals.TypPositionKopieroptionen.PreisProLohnminKopieren
                 End If
             End If
             PropertyChanged("PreisProLohnminKopieren")
@@ -126,14 +126,14 @@ Public Class clsPositionKopieroption
     End Property
     Public Property PreisProLohnminVonZielUebernehmen As Boolean
         Get
-            Return CBool(intKopieroption And ProjektRegieGlobals.TypPositionKopieroptionen.LohnPreisProMinUebernehmen)
+            Return CBool(intKopieroption And ProjektRegieGlobals.TypPositionKopieroptionen.PreisProLohnminVonZielUebernehmen)
         End Get
         Set(ByVal value As Boolean)
             If value Then
-                intKopieroption = CType(intKopieroption Or ProjektRegieGlobals.TypPositionKopieroptionen.LohnPreisProMinUebernehmen, ProjektRegieGlobals.TypPositionKopieroptionen)
+                intKopieroption = CType(intKopieroption Or ProjektRegieGlobals.TypPositionKopieroptionen.PreisProLohnminVonZielUebernehmen, ProjektRegieGlobals.TypPositionKopieroptionen)
             Else
                 If PreisProLohnminVonZielUebernehmen Then
-                    intKopieroption -= ProjektRegieGlobals.TypPositionKopieroptionen.LohnPreisProMinUebernehmen
+                    intKopieroption -= ProjektRegieGlobals.TypPositionKopieroptionen.PreisProLohnminVonZielUebernehmen
                 End If
             End If
             PropertyChanged("PreisProLohnminVonZielUebernehmen")
@@ -143,14 +143,14 @@ Public Class clsPositionKopieroption
 
     Public Property KurztextUebernehmen As Boolean
         Get
-            Return CBool(intKopieroption And ProjektRegieGlobals.TypPositionKopieroptionen.DateiKurztextKopieren)
+            Return CBool(intKopieroption And ProjektRegieGlobals.TypPositionKopieroptionen.KurztextUebernehmen)
         End Get
         Set(ByVal value As Boolean)
             If value Then
-                intKopieroption = CType(intKopieroption Or ProjektRegieGlobals.TypPositionKopieroptionen.DateiKurztextKopieren, ProjektRegieGlobals.TypPositionKopieroptionen)
+                intKopieroption = CType(intKopieroption Or ProjektRegieGlobals.TypPositionKopieroptionen.KurztextUebernehmen, ProjektRegieGlobals.TypPositionKopieroptionen)
             Else
                 If KurztextUebernehmen Then
-                    intKopieroption -= ProjektRegieGlobals.TypPositionKopieroptionen.DateiKurztextKopieren
+                    intKopieroption -= ProjektRegieGlobals.TypPositionKopieroptionen.KurztextUebernehmen
                 End If
             End If
             PropertyChanged("KurztextUebernehmen")
@@ -159,14 +159,14 @@ Public Class clsPositionKopieroption
 
     Public Property LangtextUebernehmen As Boolean
         Get
-            Return CBool(intKopieroption And ProjektRegieGlobals.TypPositionKopieroptionen.DateiLangtextKopieren)
+            Return CBool(intKopieroption And ProjektRegieGlobals.TypPositionKopieroptionen.LangtextUebernehmen)
         End Get
         Set(ByVal value As Boolean)
             If value Then
-                intKopieroption = CType(intKopieroption Or ProjektRegieGlobals.TypPositionKopieroptionen.DateiLangtextKopieren, ProjektRegieGlobals.TypPositionKopieroptionen)
+                intKopieroption = CType(intKopieroption Or ProjektRegieGlobals.TypPositionKopieroptionen.LangtextUebernehmen, ProjektRegieGlobals.TypPositionKopieroptionen)
             Else
                 If LangtextUebernehmen Then
-                    intKopieroption -= ProjektRegieGlobals.TypPositionKopieroptionen.DateiLangtextKopieren
+                    intKopieroption -= ProjektRegieGlobals.TypPositionKopieroptionen.LangtextUebernehmen
                 End If
             End If
             PropertyChanged("LangtextUebernehmen")
@@ -174,14 +174,14 @@ Public Class clsPositionKopieroption
     End Property
     Public Property MaterialUebernehmen As Boolean
         Get
-            Return CBool(intKopieroption And ProjektRegieGlobals.TypPositionKopieroptionen.MaterialKopieren)
+            Return CBool(intKopieroption And ProjektRegieGlobals.TypPositionKopieroptionen.MaterialUebernehmen)
         End Get
         Set(ByVal value As Boolean)
             If value Then
-                intKopieroption = CType(intKopieroption Or ProjektRegieGlobals.TypPositionKopieroptionen.MaterialKopieren, ProjektRegieGlobals.TypPositionKopieroptionen)
+                intKopieroption = CType(intKopieroption Or ProjektRegieGlobals.TypPositionKopieroptionen.MaterialUebernehmen, ProjektRegieGlobals.TypPositionKopieroptionen)
             Else
                 If MaterialUebernehmen Then
-                    intKopieroption -= ProjektRegieGlobals.TypPositionKopieroptionen.MaterialKopieren
+                    intKopieroption -= ProjektRegieGlobals.TypPositionKopieroptionen.MaterialUebernehmen
                 End If
             End If
             PropertyChanged("MaterialUebernehmen")
@@ -189,14 +189,14 @@ Public Class clsPositionKopieroption
     End Property
     Public Property LohnUebernehmen As Boolean
         Get
-            Return CBool(intKopieroption And ProjektRegieGlobals.TypPositionKopieroptionen.LohnKopieren)
+            Return CBool(intKopieroption And ProjektRegieGlobals.TypPositionKopieroptionen.LohnUebernehmen)
         End Get
         Set(ByVal value As Boolean)
             If value Then
-                intKopieroption = CType(intKopieroption Or ProjektRegieGlobals.TypPositionKopieroptionen.LohnKopieren, ProjektRegieGlobals.TypPositionKopieroptionen)
+                intKopieroption = CType(intKopieroption Or ProjektRegieGlobals.TypPositionKopieroptionen.LohnUebernehmen, ProjektRegieGlobals.TypPositionKopieroptionen)
             Else
                 If LohnUebernehmen Then
-                    intKopieroption -= ProjektRegieGlobals.TypPositionKopieroptionen.LohnKopieren
+                    intKopieroption -= ProjektRegieGlobals.TypPositionKopieroptionen.LohnUebernehmen
                 End If
             End If
             PropertyChanged("LohnUebernehmen")

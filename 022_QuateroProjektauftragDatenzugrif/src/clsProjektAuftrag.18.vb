@@ -196,10 +196,10 @@ Partial Public Class clsProjektauftrag
         End If
 
         ' With no customer setting, the global default for work values applies.
-        If objH.ArbeitszeitArt = Quatero.Adressen.Allgemein.AdrArbeitszeitArt.undef Then
+        If objH.ArbeitszeitArt = Quatero.Adressen.Allgemein.AdrArbeitszeitArt.Ueber_Vorgabewerte_steuern Then
             Me.UseArbeitswerte = ProjektRegieVorgaben.AUFTR_UseArbeitswerte
         Else
-            Me.UseArbeitswerte = (objH.ArbeitszeitArt = Quatero.Adressen.Allgemein.AdrArbeitszeitArt.ArbeitswerteSetzen)
+            Me.UseArbeitswerte = (objH.ArbeitszeitArt = Quatero.Adressen.Allgemein.AdrArbeitszeitArt.Nach_Arbeitswerte_abrechnen)
         End If
         MinutenProArbeitswert = ProjektRegieVorgaben.AUFTR_MinutenProArbeitswert
 

@@ -58,7 +58,7 @@ Partial Public Class clsProjektauftrag
         ' UST is divided by 100, so a value of 19 is stored as 0.19.
         Dim RechDS = objDTABRechnungen.AddAuftrag_RechnungenRow(AuftragNr, Date.Today, strRechErluterung,
                  0.00, 0, Hauswaehrung, Druckwaehrung, 0.0, 0.0, strTestDruck, 0.0, AB_Netto, 0.0, RechnungNr,
-                 UST / 100, String.Empty, String.Empty, MWST, False, ProjektVorgaben.GetGegenKonto(TypAuftragStatus.clsAuftrag, False), Wechselkurs, WechselkursPJWaehrung, 0, 0, 0)
+                 UST / 100, String.Empty, String.Empty, MWST, False, evrovanProjektauftrag.ProjektVorgaben.GetGegenKonto(TypAuftragStatus.StatusAbschlagRechnung, False), Wechselkurs, WechselkursPJWaehrung, 0, 0, 0)
         Dim RechnungModel = CreateABRechnungModel(RechDS)
         ' A clerk is set only when clerks are kept per status: either the logged-in program
         ' user or the configured default.
@@ -76,7 +76,7 @@ Partial Public Class clsProjektauftrag
         objAdapter.Update(objDTABRechnungen)
 
 
-        AuftragDefaultDrucktexteEintragen(AuftragNr, TypAuftragStatus.StatusAbschlagRechnung, RechnungNr)
+        evrovanProjektauftrag.AuftragDefaultDrucktexteEintragen(AuftragNr, TypAuftragStatus.StatusAbschlagRechnung, RechnungNr)
         AfterAbschlagsrechnungAnlegen(RechnungNr)
         RaiseEvent DetailVorgangAngelegt(TypAuftragStatus.StatusAbschlagRechnung, RechnungNr)
 

@@ -315,7 +315,7 @@ Partial Public Class clsProjektauftrag
             ' DrucktexteLKZ is read only when the object is created. A later change takes effect
             ' only after this property is set to Nothing.
             If objDruckStandardtexte Is Nothing Then
-                objDruckStandardtexte = New clsDruckStandardtexte(Basis.Datenbank.SqlConnect.GetSqlCon, DrucktexteLKZ)
+                objDruckStandardtexte = New ProjektRegieauftrag.Basis.ClsDruckStandardtexte(DrucktexteLKZ)
             End If
             Return objDruckStandardtexte
         End Get

@@ -41,7 +41,7 @@ Partial Public Class clsProjektauftrag
                             evrovanProjektauftragSonstigeDaten.AuftragSaveSonstigeDaten(Datenbank.SqlConnect.GetSqlCon(), AuftragNr, evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.Sachbearbeiter, Value, "", evrovanProjektauftrag.TypAuftragStatus.StatusAuftragBestätigung, False)
                         End If
                         AuftragDaten.Sachbearbeiter = Left(Value, 30)
-                    Case evrovanProjektauftrag.TypAuftragStatus.StatusABRechnung
+                    Case evrovanProjektauftrag.TypAuftragStatus.StatusAbschlagRechnung
                         If Not (AktABRechnung Is Nothing) Then
                             AktABRechnung.Sachbearbeiter = Value
                             AuftragDaten.Sachbearbeiter = Left(Value, 30)

@@ -146,7 +146,7 @@ Partial Public Class clsProjektauftrag
             ' If editing is not allowed, the number is always locked. Otherwise it is locked
             ' only when it is set, already exists for a debtor, and that check is not
             ' suppressed.
-            If CheckBearbeitenErlaubt(evrovanProjektauftrag.TypAuftragStatus.Rechnung, RechnungNr, "", False, False) Then
+            If CheckBearbeitenErlaubt(evrovanProjektauftrag.TypAuftragStatus.StatusSchlußRechnung, RechnungNr, "", False, False) Then
                 If RechnungNr <> "" AndAlso Debitoren.Allgemein.DebitorBase.ExistsInDb(RechnungNr) AndAlso Not GlobaleVorgaben.Debitoren_RgNrCheckUnterdrücken Then
                     Return True
                 Else

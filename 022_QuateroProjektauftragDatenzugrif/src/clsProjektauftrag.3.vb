@@ -285,7 +285,7 @@ Partial Public Class clsProjektauftrag
         ' The stamp runs year, day, month, then time to the second, so 5 March 2024 14:07:09 gives
         ' "tmpZUGFERD240503140709.xml". Two calls within the same second return the same name.
         ' LokalerPfad is joined directly, so it has to end with a path separator.
-        Return ProgPfad.LokalerPfad & "tmpZUGFERD" & Format(System.DateTime.Now, "yyddMMHHmmss") & ".xml"
+        Return App.ProgPfad.LokalerPfad & "tmpZUGFERD" & Format(System.DateTime.Now, "yyddMMHHmmss") & ".xml"
     End Function
     ''' <summary>
     ''' Formatiert einen Double zwecks Ausgabe im XRechnungsformat

@@ -329,7 +329,7 @@ Partial Public Class clsProjektauftrag
             ' cached value is returned without rereading. With no stored row, the default
             ' setting applies, and a single space is used when that setting has no value.
             If strZUGFeRD_Zeilenumbruchzeichen = "nix" Then
-                Dim row As tblAuftrag_SonstDaten.Auftrag_SonstDatenRow = Me.GetSonstDatenRow(0, "", TypSonstigeAuftragsDaten.ZUGFeRD_CrLfZeichen)
+                Dim row As tblAuftrag_SonstDaten.Auftrag_SonstDatenRow = Me.GetSonstDatenRow(0, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.ZUGFeRD_CrLfZeichen)
                 If Not row Is Nothing Then
                     strZUGFeRD_Zeilenumbruchzeichen = row.Wert
                 Else
@@ -339,7 +339,7 @@ Partial Public Class clsProjektauftrag
             Return strZUGFeRD_Zeilenumbruchzeichen
         End Get
         Set(value As String)
-            Dim row As tblAuftrag_SonstDaten.Auftrag_SonstDatenRow = Me.GetSonstDatenRow(0, "", TypSonstigeAuftragsDaten.ZUGFeRD_CrLfZeichen)
+            Dim row As tblAuftrag_SonstDaten.Auftrag_SonstDatenRow = Me.GetSonstDatenRow(0, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.ZUGFeRD_CrLfZeichen)
             ' An empty value is stored as a single space.
             If value = "" Then
                 value = " "
@@ -348,13 +348,13 @@ Partial Public Class clsProjektauftrag
             If Not row Is Nothing Then
                 row.Wert = value
             Else
-                Me.SetSonstDaten(0, "", TypSonstigeAuftragsDaten.ZUGFeRD_CrLfZeichen, value)
+                Me.SetSonstDaten(0, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.ZUGFeRD_CrLfZeichen, value)
             End If
         End Set
     End Property
     Public Overridable Property ZUGFeRD_Variante As Integer
         Get
-            Dim row As tblAuftrag_SonstDaten.Auftrag_SonstDatenRow = Me.GetSonstDatenRow(0, "", TypSonstigeAuftragsDaten.ZUGFeRDVariante)
+            Dim row As tblAuftrag_SonstDaten.Auftrag_SonstDatenRow = Me.GetSonstDatenRow(0, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.ZUGFeRDVariante)
             If Not row Is Nothing AndAlso Not row.IsWertNull AndAlso IsNumeric(row.Wert) Then
                 Return CInt(row.Wert)
             Else
@@ -363,7 +363,7 @@ Partial Public Class clsProjektauftrag
             End If
         End Get
         Set(value As Integer)
-            SetSonstDaten(0, "", TypSonstigeAuftragsDaten.ZUGFeRDVariante, CStr(value))
+            SetSonstDaten(0, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.ZUGFeRDVariante, CStr(value))
             PropertyChanged("ZUGFeRD_Variante")
             PropertyChanged("XRechnungErzeugen")
             PropertyChanged(cXRechnung_LeitwegID_OK)
@@ -388,7 +388,7 @@ Partial Public Class clsProjektauftrag
             ' The list is read from the stored row only once and then kept. With no row or a
             ' null value, an empty collection bound to this order is used instead.
             If objZUGFeRD_DateianhangCollection Is Nothing Then
-                objRowZUGFeRD_Dokumente = Me.GetSonstDatenRow(0, "", TypSonstigeAuftragsDaten.WeitereZUGFeRD_Dateien)
+                objRowZUGFeRD_Dokumente = Me.GetSonstDatenRow(0, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.WeitereZUGFeRD_Dateien)
                 If Not objRowZUGFeRD_Dokumente Is Nothing AndAlso Not objRowZUGFeRD_Dokumente.IsWertNull Then
                     objZUGFeRD_DateianhangCollection = GetDateilisteFromString(objRowZUGFeRD_Dokumente.Wert, CType(Me, IProjektRegieVorgang))
                 End If
@@ -439,7 +439,7 @@ Partial Public Class clsProjektauftrag
 
     Public Property LeitwegID As String
         Get
-            Dim row As tblAuftrag_SonstDaten.Auftrag_SonstDatenRow = Me.GetSonstDatenRow(0, "", TypSonstigeAuftragsDaten.LeitwegID)
+            Dim row As tblAuftrag_SonstDaten.Auftrag_SonstDatenRow = Me.GetSonstDatenRow(0, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.LeitwegID)
             ' Without a stored row the routing ID reads as an empty string.
             If Not row Is Nothing Then
                 Return row.Wert
@@ -448,7 +448,7 @@ Partial Public Class clsProjektauftrag
             End If
         End Get
         Set(value As String)
-            Me.SetSonstDaten(0, "", TypSonstigeAuftragsDaten.LeitwegID, value.ToString)
+            Me.SetSonstDaten(0, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.LeitwegID, value.ToString)
             ' Other ZUGFeRD values that depend on the routing ID are refreshed after every
             ' assignment.
             Me.DoPropertyChanged_UpdateZUGFeRDWerte()

@@ -47,7 +47,7 @@ Partial Public Class clsProjektauftrag
         ' rates.
         If (From s As tblAuftrag_MWSTSaetze.Auftrag_MWSTSaetzeRow In objTableAuftragMWSTSaetze.Rows Where s.Status = AuftragStatus And s.SonstKey = SonstKey Select s).Count = 0 Then
             'Auftrag MWSt-Sätze nicht vorhanden. Daten uebertragen
-            If AuftragStatus = TypAuftragStatus.Angebot And SonstKey = "" Then
+            If AuftragStatus = TypAuftragStatus.StatusAngebot And SonstKey = "" Then
                 'Noch kein Angebot angelegt: Wir gehen vom Streitfall aus
                 '1. Freitext Ohe MWSt.
                 cTemp.Add(New clsProjektMWSTSatz(3,
@@ -116,7 +116,7 @@ Partial Public Class clsProjektauftrag
                 End If
             Next
 
-            If AuftragStatus = TypAuftragStatus.Angebot And SonstKey = "" Then
+            If AuftragStatus = TypAuftragStatus.StatusAngebot And SonstKey = "" Then
                 'Auftragsspezifischen Eigenen MWSt.-Satz hinzu
                 For Each mws As clsProjektMWSTSatz In cTemp
                     ' UST is applied to entry ID 1 of the base offer. For example, 19 against a
@@ -263,7 +263,7 @@ Partial Public Class clsProjektauftrag
             Dim ds As DataSet
             ' The clerk per stage is used only when the setting is on and the stage is not the
             ' offer.
-            If FuerAuftragStatus = TypAuftragStatus.Angebot OrElse Not GlobaleVorgaben.AUFTR_SachbearbProStatus Then
+            If FuerAuftragStatus = TypAuftragStatus.StatusAngebot OrElse Not GlobaleVorgaben.AUFTR_SachbearbProStatus Then
                 DatenEmpfänger.SetVariable(strPrefix & "Sachbearbeiter", AuftragDaten.Sachbearbeiter.ToString(), "", True, False)
                 ' Quotes are doubled so the name fits inside the SQL literal. The first matching
                 ' address supplies the phone number, and no match gives "".
@@ -301,7 +301,7 @@ Partial Public Class clsProjektauftrag
             If AuftragDaten.IsBearbeitungsStatusNull Then
                 DatenEmpfänger.SetVariable(strPrefix & "BearbeitungsStatusBezeichnung", "", "", False, False)
             Else
-                DatenEmpfänger.SetVariable(strPrefix & "BearbeitungsStatusBezeichnung", GetAuftragBearbeitungsStatusText(AuftragDaten.BearbeitungsStatus), "", False, False)
+                DatenEmpfänger.SetVariable(strPrefix & "BearbeitungsStatusBezeichnung", evrovanProjektauftrag.GetAuftragBearbeitungsStatusText(AuftragDaten.BearbeitungsStatus), "", False, False)
             End If
             DatenEmpfänger.SetVariable(strPrefix & "AuftragStatusBezeichnung", GetAuftragStatusText(AuftragDaten.Status), "", False, False)
 

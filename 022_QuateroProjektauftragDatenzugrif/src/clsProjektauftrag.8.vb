@@ -236,7 +236,7 @@ Partial Public Class clsProjektauftrag
 			' Vorsichtsmassnahme: diese Option macht nur bei bestimmten Dokumenttypen Sinn
 			If (AuftragStatus = TypAuftragStatus.StatusAbschlagRechnung OrElse AuftragStatus = TypAuftragStatus.StatusSchlußRechnung) OrElse AuftragStatus = TypAuftragStatus.StatusGutschrift Then Return False
 			Dim laData As String = ""
-			If AuftragLoadSonstigeDaten(AuftragNr, TypSonstigeAuftragsDaten.RechnungsAbschlußUnterdrücken, laData, "", AuftragStatus, "0", False, False) Then
+			If evrovanProjektauftragSonstigeDaten.AuftragLoadSonstigeDaten(AuftragNr, evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.RechnungsAbschlußUnterdrücken, laData, "", AuftragStatus, "0", False, False) Then
 				' Val reads only a leading number, so non-numeric text counts as 0 and yields
 				' False. A failed load also yields False.
 				Return (Val(laData) <> 0)
@@ -249,10 +249,10 @@ Partial Public Class clsProjektauftrag
 			' ermitteln sonstige Daten
 			If Value Then
 				' save nur bei true
-				AuftragSaveSonstigeDaten(SqlConnect.GetSqlCon, AuftragNr, TypSonstigeAuftragsDaten.RechnungsAbschlußUnterdrücken, IIf(Value, "1", "0"), "", AuftragStatus, False)
+				evrovanProjektauftragSonstigeDaten.AuftragSaveSonstigeDaten(SqlConnect.GetSqlCon, AuftragNr, evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.RechnungsAbschlußUnterdrücken, IIf(Value, "1", "0"), "", AuftragStatus, False)
 			Else
 				' delete nur bei false
-				AuftragDeleteSonstigeDaten(SqlConnect.GetSqlCon, AuftragNr, TypSonstigeAuftragsDaten.RechnungsAbschlußUnterdrücken, "", AuftragStatus, False)
+				evrovanProjektauftragSonstigeDaten.AuftragDeleteSonstigeDaten(SqlConnect.GetSqlCon, AuftragNr, evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.RechnungsAbschlußUnterdrücken, "", AuftragStatus, False)
 			End If
 			' Notification PropertyChanged
 			PropertyChanged("EingabeRechabschlussUnterdruecken")
@@ -376,7 +376,7 @@ Partial Public Class clsProjektauftrag
 			' Position remarks are not part of AuftragDaten but a separate record under SonstKey
 			' and the order status. Any non-zero number there sets &H4, and text that CDbl cannot
 			' convert leaves it clear.
-			If AuftragLoadSonstigeDaten(AuftragNr, TypSonstigeAuftragsDaten.PosBemerkungenDrucken, laDummy, SonstKey, AuftragStatus, "0", False, False) Then
+			If evrovanProjektauftragSonstigeDaten.AuftragLoadSonstigeDaten(AuftragNr, evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.PosBemerkungenDrucken, laDummy, SonstKey, AuftragStatus, "0", False, False) Then
 				Try
 					If CDbl(laDummy) <> 0 Then intEingabeTextausgabeVariante = intEingabeTextausgabeVariante Or &H4
 				Catch ex As Exception
@@ -395,9 +395,9 @@ Partial Public Class clsProjektauftrag
 			' Remarks printing is stored as "1" when set, and the record is deleted when cleared,
 			' so a missing record reads as off.
 			If (Value And &H4) <> 0 Then
-				AuftragSaveSonstigeDaten(SqlConnect.GetSqlCon, AuftragNr, TypSonstigeAuftragsDaten.PosBemerkungenDrucken, "1", SonstKey, AuftragStatus, False)
+				evrovanProjektauftragSonstigeDaten.AuftragSaveSonstigeDaten(SqlConnect.GetSqlCon, AuftragNr, evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.PosBemerkungenDrucken, "1", SonstKey, AuftragStatus, False)
 			Else
-				AuftragDeleteSonstigeDaten(SqlConnect.GetSqlCon, AuftragNr, TypSonstigeAuftragsDaten.PosBemerkungenDrucken, SonstKey, AuftragStatus, False)
+				evrovanProjektauftragSonstigeDaten.AuftragDeleteSonstigeDaten(SqlConnect.GetSqlCon, AuftragNr, evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.PosBemerkungenDrucken, SonstKey, AuftragStatus, False)
 			End If
 			If laLangTextDrucken <> AuftragDaten.TextDruckenLang Then
 				' Kurz/Langtext auf Hierarchieebene

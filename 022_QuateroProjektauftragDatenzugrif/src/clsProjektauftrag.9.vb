@@ -408,7 +408,7 @@ Partial Public Class clsProjektauftrag
         Dim objDELNotierung As New clsAuftrag_DEL_NotierungenZuStatusCollection(Me, TypAuftragStatus.StatusAngebot, Row.NACHTRKZ)
         DELNotierungen.Add(objDELNotierung)
 
-        AuftragDefaultDrucktexteEintragen(AuftragNr, TypAuftragStatus.StatusAngebot, Row.NACHTRKZ)
+        evrovanProjektauftrag.AuftragDefaultDrucktexteEintragen(AuftragNr, TypAuftragStatus.StatusAngebot, Row.NACHTRKZ)
         Call AfterAngebotAnlegen(Row.NACHTRKZ.ToString)
         ' The event is raised last, after saving, print texts and the hook, so handlers see
         ' the complete offer.
@@ -588,7 +588,7 @@ Partial Public Class clsProjektauftrag
                         ' The move works on the database directly, so a position collection
                         ' already loaded for the new status is reloaded to show the moved
                         ' rows.
-                        Move_Auftrag_Positionen_Angebot_In_Auftrag_Positionen(Connection, AuftragNr, "")
+                        evrovanProjektauftrag.Move_Auftrag_Positionen_Angebot_In_Auftrag_Positionen(Connection, AuftragNr, "")
 
                         If PositionenZuStatusLoaded(AuftragStatusNeu, "", Nothing, False) Then PositionenZuStatus(AuftragStatusNeu, "", CType(Nothing, clsPositionenEingrenzung), False, False).ReloadData(True)
                     End If

@@ -339,12 +339,12 @@ Partial Public Class clsProjektauftrag
     Public Property ReferenznummerKunde As String
         Get
             Dim dtr As tblAuftrag_SonstDaten.Auftrag_SonstDatenRow
-            dtr = GetSonstDatenRow(TypAuftragStatus.OhneVorgang, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.ReferenznummerKunde)
+            dtr = GetSonstDatenRow(TypAuftragStatus.StatusNichtFestgelegt, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.ReferenznummerKunde)
             If dtr IsNot Nothing Then Return dtr.Wert
             Return ""
         End Get
         Set(ByVal Value As String)
-            SetSonstDaten(TypAuftragStatus.OhneVorgang, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.ReferenznummerKunde, Value)
+            SetSonstDaten(TypAuftragStatus.StatusNichtFestgelegt, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.ReferenznummerKunde, Value)
             PropertyChanged("ReferenznummerKunde")
         End Set
     End Property
@@ -352,12 +352,12 @@ Partial Public Class clsProjektauftrag
     Public Overridable Property SachbearbeiterKunde As String
         Get
             Dim dtr As tblAuftrag_SonstDaten.Auftrag_SonstDatenRow
-            dtr = GetSonstDatenRow(TypAuftragStatus.OhneVorgang, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.SachbearbeiterKunde)
+            dtr = GetSonstDatenRow(TypAuftragStatus.StatusNichtFestgelegt, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.SachbearbeiterKunde)
             If dtr IsNot Nothing Then Return dtr.Wert
             Return ""
         End Get
         Set(ByVal Value As String)
-            SetSonstDaten(TypAuftragStatus.OhneVorgang, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.SachbearbeiterKunde, Value)
+            SetSonstDaten(TypAuftragStatus.StatusNichtFestgelegt, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.SachbearbeiterKunde, Value)
             PropertyChanged("SachbearbeiterKunde")
         End Set
     End Property
@@ -365,7 +365,7 @@ Partial Public Class clsProjektauftrag
     Public Property BestelldatumKunde As Date?
         Get
             Dim dtr As tblAuftrag_SonstDaten.Auftrag_SonstDatenRow
-            dtr = GetSonstDatenRow(TypAuftragStatus.OhneVorgang, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.BestelldatumKunde)
+            dtr = GetSonstDatenRow(TypAuftragStatus.StatusNichtFestgelegt, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.BestelldatumKunde)
             If dtr IsNot Nothing AndAlso dtr.Wert <> "" Then
                 Dim DatTmp As Date
                 ' A stored value that does not parse as a date reads as Nothing, just like an
@@ -376,11 +376,11 @@ Partial Public Class clsProjektauftrag
         End Get
         Set(ByVal Value As Date?)
             If Not Value.HasValue Then
-                SetSonstDaten(TypAuftragStatus.OhneVorgang, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.BestelldatumKunde, "")
+                SetSonstDaten(TypAuftragStatus.StatusNichtFestgelegt, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.BestelldatumKunde, "")
             Else
                 ' Stored in the sortable "s" format (yyyy-MM-ddTHH:mm:ss), independent of the
                 ' current culture.
-                SetSonstDaten(TypAuftragStatus.OhneVorgang, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.BestelldatumKunde, Value.Value.ToString("s"))
+                SetSonstDaten(TypAuftragStatus.StatusNichtFestgelegt, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.BestelldatumKunde, Value.Value.ToString("s"))
             End If
             PropertyChanged("BestelldatumKunde")
         End Set
@@ -419,7 +419,7 @@ Partial Public Class clsProjektauftrag
     End Property
     Public Property Leistungsdatum As Date?
         Get
-            Dim LeistungsdatumRead As String = WeitereAuftragdaten.Item(TypAuftragStatus.Leistungszeitraum, "")
+            Dim LeistungsdatumRead As String = WeitereAuftragdaten(TypAuftragStatus.StatusAbschlagRechnung, "")
             ' Values that are not dates, or dates on or before 1 Jan 2000, read as Nothing.
             If IsDate(LeistungsdatumRead) AndAlso CDate(LeistungsdatumRead) > DateSerial(2000, 1, 1) Then
                 Return CType(LeistungsdatumRead, Date)
@@ -429,18 +429,18 @@ Partial Public Class clsProjektauftrag
         End Get
         Set(ByVal Value As Date?)
             If Not Value.HasValue Then
-                WeitereAuftragdaten.Item(TypAuftragStatus.Leistungszeitraum, "") = ""
+                WeitereAuftragdaten(TypAuftragStatus.StatusAbschlagRechnung, "") = ""
             Else
                 ' CStr writes the date in the current culture, and the getter parses it back
                 ' with the same culture.
-                WeitereAuftragdaten.Item(TypAuftragStatus.Leistungszeitraum, "") = CStr(Value.Value)
+                WeitereAuftragdaten(TypAuftragStatus.StatusAbschlagRechnung, "") = CStr(Value.Value)
             End If
             PropertyChanged("Leistungsdatum")
         End Set
     End Property
     Public Property BisLeistungsdatum As Date?
         Get
-            Dim LeistungsdatumRead As String = WeitereAuftragdaten.BisLeistungsdatum(TypAuftragStatus.Leistungszeitraum, "")
+            Dim LeistungsdatumRead As String = WeitereAuftragdaten.BisLeistungsdatum(TypAuftragStatus.StatusAbschlagRechnung, "")
             If IsDate(LeistungsdatumRead) AndAlso CDate(LeistungsdatumRead) > DateSerial(2000, 1, 1) Then
                 Return CType(LeistungsdatumRead, Date)
             Else
@@ -449,9 +449,9 @@ Partial Public Class clsProjektauftrag
         End Get
         Set(ByVal Value As Date?)
             If Not Value.HasValue Then
-                WeitereAuftragdaten.BisLeistungsdatum(TypAuftragStatus.Leistungszeitraum, "") = ""
+                WeitereAuftragdaten.BisLeistungsdatum(TypAuftragStatus.StatusAbschlagRechnung, "") = ""
             Else
-                WeitereAuftragdaten.BisLeistungsdatum(TypAuftragStatus.Leistungszeitraum, "") = CStr(Value.Value)
+                WeitereAuftragdaten.BisLeistungsdatum(TypAuftragStatus.StatusAbschlagRechnung, "") = CStr(Value.Value)
             End If
             PropertyChanged("BisLeistungsdatum")
         End Set
@@ -469,7 +469,7 @@ Partial Public Class clsProjektauftrag
             ' The row is looked up once and then cached. As long as no row exists, every read
             ' searches again.
             If objRowBeschreibung_Leistungszeitraum Is Nothing Then objRowBeschreibung_Leistungszeitraum = _
-                        GetSonstDatenRow(TypAuftragStatus.Leistungszeitraum, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.BeschreibungLeistungszeitraum)
+                        GetSonstDatenRow(TypAuftragStatus.StatusAbschlagRechnung, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.BeschreibungLeistungszeitraum)
             If objRowBeschreibung_Leistungszeitraum Is Nothing Then
                 Return ""
             Else
@@ -477,7 +477,7 @@ Partial Public Class clsProjektauftrag
             End If
         End Get
         Set(ByVal Value As String)
-            SetSonstDaten(TypAuftragStatus.Leistungszeitraum, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.BeschreibungLeistungszeitraum, Value)
+            SetSonstDaten(TypAuftragStatus.StatusAbschlagRechnung, "", evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.BeschreibungLeistungszeitraum, Value)
             PropertyChanged("Beschreibung_Leistungszeitraum")
         End Set
     End Property

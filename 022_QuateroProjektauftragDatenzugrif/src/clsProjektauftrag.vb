@@ -437,13 +437,13 @@ Partial Public Class clsProjektauftrag
     Public Property InTerminplanerAnzeigen As Boolean
         Get
             ' Not cached. Every read asks the scheduler provider again.
-            Return tpProjektObjektProvider.IsProjektInTerminplaner(Me.AuftragNr, tpProjektObjektProvider.ProjektArt.Auftrag)
+            Return tpProjektObjektProvider.IsProjektInTerminplaner(Me.AuftragNr, tpProjektObjektProvider.ProjektArt.P)
         End Get
         Set(ByVal value As Boolean)
             If value = True Then
-                tpProjektObjektProvider.ProjektInTerminplanerEinblenden(Me.AuftragNr, tpProjektObjektProvider.ProjektArt.Auftrag)
+                tpProjektObjektProvider.ProjektInTerminplanerEinblenden(Me.AuftragNr, tpProjektObjektProvider.ProjektArt.P)
             Else
-                tpProjektObjektProvider.ProjektInTerminplanerAusblenden(Me.AuftragNr, tpProjektObjektProvider.ProjektArt.Auftrag)
+                tpProjektObjektProvider.ProjektInTerminplanerAusblenden(Me.AuftragNr, tpProjektObjektProvider.ProjektArt.P)
             End If
             PropertyChanged("InTerminplanerAnzeigen")
         End Set
@@ -511,7 +511,7 @@ Partial Public Class clsProjektauftrag
     Public Function GetInterneBestellnummern() As Quatero.ProjektRegieauftrag.Basis.clsInterneBestellnummern
         ' Created on first request and then shared by all callers of this instance.
         If objInterneBestellnummern Is Nothing Then
-            objInterneBestellnummern = New clsInterneBestellnummern
+            objInterneBestellnummern = New Quatero.ProjektRegieauftrag.Basis.clsInterneBestellnummern
         End If
         Return objInterneBestellnummern
     End Function

@@ -257,7 +257,7 @@ Partial Public Class clsProjektauftrag
                 objAnzeigeView = System.Windows.Data.CollectionViewSource.GetDefaultView(MWSTSaetze)
                 ' Hides zero tax rates. Every item is cast to clsProjektMWSTSatz, so the
                 ' collection must hold only that type.
-                objAnzeigeView.Filter = Function(objItem) CType(objItem, clsProjektMWSTSatz).MWSTSatz <> 0
+                objAnzeigeView.Filter = Function(objItem) CType(objItem, clsProjektMWSTSatz).MWSTSatzProzent <> 0
             End If
             Return objAnzeigeView
         End Get

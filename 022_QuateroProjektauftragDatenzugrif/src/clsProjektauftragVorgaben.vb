@@ -327,7 +327,7 @@ Public Class clsProjektauftragVorgaben
                     Return MyPosKopieroption.Kopieroption
                 End If
             Next
-            Return ProjektRegieGlobals.TypPositionKopieroptionen.wie_Originalposition
+            Return ProjektRegieGlobals.TypPositionKopieroptionen.AllesKopieren
         End Get
         Set(ByVal value As ProjektRegieGlobals.TypPositionKopieroptionen)
 
@@ -499,10 +499,10 @@ Public Class clsProjektauftragVorgaben
             ' argument.
             If blnAuchBeiGAEBBieter_ZeilenTypZuweisen.Wert Then
                 Select Case AktZeilenTyp
-                    Case AuftragPositionsarten.apaStandard, AuftragPositionsarten.apaGAEBVoGesamtBetrag
+                    Case evrovanProjektauftrag.AuftragPositionsarten.apaStandard, evrovanProjektauftrag.AuftragPositionsarten.apaGAEBVoGesamtBetrag
                         Return True
                 End Select
-                Return (AktZeilenTyp = AuftragPositionsarten.apaGAEBVoBedarfsposition)
+                Return (AktZeilenTyp = evrovanProjektauftrag.AuftragPositionsarten.apaGAEBVoBedarfsposition)
             Else
                 Return False
             End If

@@ -44,7 +44,7 @@ Public Class clsProjektauftragZuschlaggruppeCollection
                 If StrMax = "999" Then
                     StrMax = "99A"
                 Else
-                    StrMax = IncString(StrMax)
+                    StrMax = UtilString.IncString(StrMax)
                 End If
                 ' Groups built from loaded rows already have objRow, so only groups created
                 ' without a row get one here, filled from their current values. Failures are

@@ -214,7 +214,7 @@ Public Class clsREBDatei
         Dim Zeilen As New Collection
         Dim neu As clsREBDatenzeile
         Dim Vorzeichen As String
-        For Each z As ProjektRegieauftrag.Basis.clsBaseREBDatenzeile In Me.Zeilen
+        For Each z As clsBaseREBDatenzeile In Me.Zeilen
             If TypeOf z Is clsREBDatenzeile AndAlso z.REB_FormelNr = 91 Then
                 Vorzeichen = CType(z, clsREBDatenzeile).VorzeichenFaktor
                 If Vorzeichen = "+" Then Vorzeichen = ""

@@ -993,12 +993,12 @@ Public Class clsStapelBearbeitungOptionen
         ' AktArtSuche is replaced on every call, including the fallback calls. After a hit it
         ' holds the search that found the record; Pos_PreisePruefen reads it directly.
         AktArtSuche = New Artikel.Suchen.Suche
-        AktArtSuche.AufrufVonModul = Artikel.Daten.ArtikelSuchenStored.eAufrufModule.Projektauftrag
+        AktArtSuche.AufrufVonModul = Artikel.Daten.ArtikelSuchenStored.eAufrufModule.Projekt
         AktArtSuche.HKZ = HKZ
-        AktArtSuche.SuchIndex = Artikel.Daten.ArtikelSuche.SuchIndexe.isiByBestellNr
+        AktArtSuche.SuchIndex = Artikel.Daten.ArtikelSuche.SuchIndexe.cnstBestellNrSuche
         AktArtSuche.LangTextLesen = LangtextLesen
         AktArtSuche.Suchbegriff = BestNr.TrimEnd
-        AktArtSuche.Suchart = Artikel.Daten.ArtikelSuchenStored.enumSuchRichtung.Exact
+        AktArtSuche.Suchart = Artikel.Daten.ArtikelSuchenStored.enumSuchRichtung.Exakt
         AktArtSuche.PreisPerBeruecksichtigen = True
         AktArtSuche.RohstoffeLesen = True
         AktArtSuche.MitKupfer = Not AktPositionen.Projektauftrag.RohstoffeKalkulieren
@@ -1106,7 +1106,7 @@ Public Class clsStapelBearbeitungOptionen
                     objP.Kennung = intAktZeilenKennung
                     objP.Multi = dblAnzahlAlt
 
-                    objP.Unterpositionen.CalcPos2Upos(True, False)
+                    CType(objP.Unterpositionen, clsUnterpositionCollection).CalcPos2Upos(True, False)
 
                 ElseIf PreispflegeOptionen.PreiseBruttoAlsVK_EKGleichLassen Then
                     objP.ReadFromArtikel(dtsDelArtikel, ColUArtikel, ColDateilinks, ColDELNotierungen, BearbPositionenTextpflege, PreispflegeOptionen.LohnminutenNeuUebernehmen Or objP.Lohnminuten = 0, PreispflegeOptionen.MaterialPreisPflegen)
@@ -1118,7 +1118,7 @@ Public Class clsStapelBearbeitungOptionen
                         objP.Multi = UtilDouble.SetNachkomma(dtsDelArtikel.ListenVk / dblAlterEP, 6)
                     End If
                     objP.EP = dblAlterEP
-                    objP.Unterpositionen.CalcPos2Upos(True, False)
+                    CType(objP.Unterpositionen, clsUnterpositionCollection).CalcPos2Upos(True, False)
                 ElseIf PreispflegeOptionen.PreiseKeinePreisuebernahme Then
                     If PreispflegeOptionen.LohnminutenPflegen Then
                         ' A catalogue article with sub-articles is only expanded into a row that
@@ -1129,7 +1129,7 @@ Public Class clsStapelBearbeitungOptionen
                             objP.EPDirekt = objTempPos.EP
                             objP.Multi = objTempPos.Multi
 
-                            objP.Unterpositionen.CalcPos2Upos(True, False)
+                            CType(objP.Unterpositionen, clsUnterpositionCollection).CalcPos2Upos(True, False)
                         Else
                             objP.LohnMinutenFremd = dtsDelArtikel.LohnMinuten
                             objP.LohnMinutenEigen = dtsDelArtikel.LohnminutenEigen
@@ -1431,16 +1431,16 @@ Public Class clsStapelBearbeitungOptionen
                         intKennung = objP.Kennung
                         ' Adds the given bits after the existing value has been corrected for the
                         ' insertion.
-                        objP.Kennung = clsPositionsKennungen.KorrektKennungNrForInsert(objP.Kennung, StapelEintragungNeueKennungNr) Or StapelEintragungNeueKennungNr
+                        objP.Kennung = evrovanProjektauftrag.clsPositionsKennungen.KorrektKennungNrForInsert(objP.Kennung, StapelEintragungNeueKennungNr) Or StapelEintragungNeueKennungNr
                         ' Wenn die Kennung ein Paketanfang war
                         If AB_IsPaketAnfang(intKennung) Then
                             ' The old value in intKennung decides here. The package flag is put
                             ' back through the same correction as the new bits.
-                            objP.Kennung = clsPositionsKennungen.KorrektKennungNrForInsert(objP.Kennung, clsPositionsKennungen.enumZeichen.PaketAnfang) Or clsPositionsKennungen.enumZeichen.PaketAnfang
+                            objP.Kennung = evrovanProjektauftrag.clsPositionsKennungen.KorrektKennungNrForInsert(objP.Kennung, evrovanProjektauftrag.S_B) Or evrovanProjektauftrag.S_B
                         End If
                         ' Wenn die Kennung ein Paketende war
                         If AB_IsPaketEnde(intKennung) Then
-                            objP.Kennung = clsPositionsKennungen.KorrektKennungNrForInsert(objP.Kennung, clsPositionsKennungen.enumZeichen.PaketEnde) Or clsPositionsKennungen.enumZeichen.PaketEnde
+                            objP.Kennung = evrovanProjektauftrag.clsPositionsKennungen.KorrektKennungNrForInsert(objP.Kennung, evrovanProjektauftrag.S_E) Or evrovanProjektauftrag.S_E
                         End If
                 End Select
 
@@ -1568,7 +1568,7 @@ Public Class clsStapelBearbeitungOptionen
 
         ' This point is reached only when the order may be edited; otherwise nothing is logged or
         ' changed.
-        Dim objL As New Basis.ProgLog(Basis.ProgLog.EvrovanModul.RegieauftragsPflege, "Stapeleintragungen " & PosCol.AuftragNr & "," & PosCol.AuftragStatus & ",'" & PosCol.SonstKey & "'")
+        Dim objL As New Basis.ProgLog(Basis.ProgLog.EvrovanModul.Kleinteile, "Stapeleintragungen " & PosCol.AuftragNr & "," & PosCol.AuftragStatus & ",'" & PosCol.SonstKey & "'")
         ' Anzahlpositionen ermitteln, um Anzahl zu korrigierenden Positionen 
         ' der ProgressBarDialogBox festzustellen
 

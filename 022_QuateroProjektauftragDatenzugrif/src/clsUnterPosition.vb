@@ -277,11 +277,11 @@ Public Class clsUnterposition
 
     Public Overrides ReadOnly Property LohnNetto As Double
         Get
-            If Zeilentyp = AuftragPositionsarten.Stundenpositionen Then
+            If Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_StundenLohn Then
                 Select Case ParentPositionCollection.KalkulationOptionen.StundenlohnKalkulationArt
                     ' With NachStdValues the sub-item's own net labour is used. Any other setting
                     ' takes the overall average.
-                    Case clsProjekauftragKalkulationVorgaben.TypStundenLohnKalkart.NachStdValues
+                    Case clsProjekauftragKalkulationVorgaben.TypStundenLohnKalkart.SelbstkostenWieBeiLohnminuten
                     Case Else
                         Return ParentPos.ParentPositionCollection.Gesamtkalkulation.MittelwertKalkDetails.LohnNettoSchnitt
                 End Select
@@ -297,16 +297,16 @@ Public Class clsUnterposition
             ' Example: 30 minutes, 1 per minute, no allowance, 20 % labour-related, 30 % overhead:
             ' 60 / 1.5 * 1.2 = 48 per hour, so 24 plus StundenBetrag.
             LohnEKEP = Lohnminuten / 60 * ((PreisProLohnMinute * 60 - AuslösungProStd) / (1 + LohngebKosten / 100 + Gemeinkosten / 100) * (1 + LohngebKosten / 100) + AuslösungProStd) + StundenBetrag
-            If Zeilentyp = AuftragPositionsarten.Stundenpositionen Then
+            If Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_StundenLohn Then
                 If ParentPos.ParentPositionCollection.KalkulationOptionen.StundenlohnKalkulationArt = clsProjekauftragKalkulationVorgaben.TypStundenLohnKalkart.GemeinkostenWieBeiLohnminuten Then
                     With ParentPos.ParentPositionCollection.Gesamtkalkulation
                         Debug.Print(.MittelwertKalkDetails.GemeinkostenProzentSchnitt)
                         Debug.Print(.MittelwertKalkDetails.LohnGebKostenProzentSchnitt)
-                        Debug.Print(SetNachkomma(Menge * (EP * Multi - AuslösungProStd), 2))
+                        Debug.Print(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(Menge * (EP * Multi - AuslösungProStd), 2))
                         ' Here the average percentages are used as fractions (1 + a + b), not
                         ' divided by 100 as on the base formula above. The result is the overhead
                         ' share per unit of Menge.
-                        Dim GKKorr = SetNachkomma(Menge * (EP * Multi - AuslösungProStd), 2) / (1 + .MittelwertKalkDetails.GemeinkostenProzentSchnitt + .MittelwertKalkDetails.LohnGebKostenProzentSchnitt) * .MittelwertKalkDetails.GemeinkostenProzentSchnitt / Menge
+                        Dim GKKorr = Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(Menge * (EP * Multi - AuslösungProStd), 2) / (1 + .MittelwertKalkDetails.GemeinkostenProzentSchnitt + .MittelwertKalkDetails.LohnGebKostenProzentSchnitt) * .MittelwertKalkDetails.GemeinkostenProzentSchnitt / Menge
                         LohnEKEP = LohnEKEP + (EP * Multi - GKKorr)
                     End With
                 Else
@@ -763,7 +763,7 @@ Public Class clsUnterposition
         Get
             ' Sum of labour, material and external unit prices, rounded to three places. The
             ' setter only raises notices.
-            Return SetNachkomma(LohnEP + MaterialEP + FremdEP, 3)
+            Return Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(LohnEP + MaterialEP + FremdEP, 3)
         End Get
         Set(value As Double)
             PropertyChanged("DruckEP")
@@ -963,7 +963,7 @@ Public Class clsUnterposition
             End If
         Next
         If OkZeilentyp = False Then
-            Zeilentyp = Datentypen.clsBasePositionCollection.AuftragPositionsarten.Unbekannt
+            Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.None
         End If
     End Sub
 

@@ -84,8 +84,8 @@ Public Class clsUnterpositionCollection
                 Pos.Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.RegiebetragNetto AndAlso _
                 Pos.Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.RegiebetragMehrwertsteuer AndAlso _
                 Pos.Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Kundenanzahlung AndAlso _
-                Pos.Zeilentyp <> AuftragPositionsarten.Leerposition) OrElse _
-                Pos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Emptyline Then
+                Pos.Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Z_Leerzeilen) OrElse _
+                Pos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Leerzeilen Then
                 C.Remove(lngPos)
             ElseIf Pos.ParentPositionCollection Is Nothing OrElse Pos.DataRow Is Nothing Then
                 lngPos = lngPos + 1
@@ -162,8 +162,8 @@ Public Class clsUnterpositionCollection
                 Pos.Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.RegiebetragNetto AndAlso _
                 Pos.Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.RegiebetragMehrwertsteuer AndAlso _
                 Pos.Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Kundenanzahlung AndAlso _
-                Pos.Zeilentyp <> AuftragPositionsarten.Leerposition) OrElse _
-                Pos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Emptyline Then
+                Pos.Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Z_Leerzeilen) OrElse _
+                Pos.Zeilentyp = evrovanProjektauftrag.AuftragPositionsarten.Z_Leerzeilen Then
                 C.Remove(lngUPos)
             Else
                 lngUPos = lngUPos + 1
@@ -786,9 +786,9 @@ Public Class clsUnterpositionCollection
     Public Overloads Sub CopyPositionen(ByVal PosToCopyCol As Collection, ByVal EinfügenVor As clsBaseProjektRegiePosition) Implements IProjektRegiePositionCollection.CopyPositionen
 
         Me.CopyPositionen(PosToCopyCol, EinfügenVor, _
-            CType((ProjektRegieGlobals.TypPositionKopieroptionen.Artikelbezeichnungübernehmen + _
+            CType((ProjektRegieGlobals.TypPositionKopieroptionen.KurztextUebernehmen + _
                     ProjektRegieGlobals.TypPositionKopieroptionen.HkZ_BstrNrübernehmen + _
-                    ProjektRegieGlobals.TypPositionKopieroptionen.Preisübernehmen + _
+                    ProjektRegieGlobals.TypPositionKopieroptionen.MitOhneEP + _
                     ProjektRegieGlobals.TypPositionKopieroptionen.Mengeübernehmen + _
                     ProjektRegieGlobals.TypPositionKopieroptionen.MitAlternativ), ProjektRegieGlobals.TypPositionKopieroptionen), False)
         Me.RenumberStructureViaNextPosition()
@@ -877,7 +877,7 @@ Public Class clsUnterpositionCollection
     Public Overrides ReadOnly Property AllowPosInsert() As Boolean
         Get
             If Me.AllowEdit Then
-                If GetStatusFürUnterpos(Me.AuftragStatus) = TypAuftragsStatus.Regie Then
+                If GetStatusFürUnterpos(Me.AuftragStatus) = TypAuftragStatus.RegieAuftrag Then
                     Return Not Me.Projektauftrag.BearbeitungGesperrt
                 Else
                     Return Not Me.Projektauftrag.BearbeitungGesperrt AndAlso _
@@ -1505,7 +1505,7 @@ Public Class clsUnterpositionCollection
         For Each P In E
             C.Add(P)
         Next
-        CopyPositionen(C, EinfügenVor, CType((ProjektRegieGlobals.TypPositionKopieroptionen.Artikelbezeichnungübernehmen + ProjektRegieGlobals.TypPositionKopieroptionen.HkZ_BstrNrübernehmen + ProjektRegieGlobals.TypPositionKopieroptionen.Preisübernehmen + ProjektRegieGlobals.TypPositionKopieroptionen.Mengeübernehmen + ProjektRegieGlobals.TypPositionKopieroptionen.MitAlternativ), ProjektRegieGlobals.TypPositionKopieroptionen), False)
+        CopyPositionen(C, EinfügenVor, CType((ProjektRegieGlobals.TypPositionKopieroptionen.KurztextUebernehmen + ProjektRegieGlobals.TypPositionKopieroptionen.HkZ_BstrNrübernehmen + ProjektRegieGlobals.TypPositionKopieroptionen.MitOhneEP + ProjektRegieGlobals.TypPositionKopieroptionen.Mengeübernehmen + ProjektRegieGlobals.TypPositionKopieroptionen.MitAlternativ), ProjektRegieGlobals.TypPositionKopieroptionen), False)
 
 
     End Sub

@@ -20,26 +20,26 @@ Public Class clsDELNotizMaterialienCollection
     Inherits ObjectModel.ObservableCollection(Of clsZeilentyp)
 
     Public Sub New()
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.NotizKupfer, "Kupfer"))
+        Me.Add(New clsZeilentyp(clsAuftrag_DEL_Notierung.TypDELNotizMaterialien.Kupfer, "Kupfer"))
 
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.NotizBlei, "Blei"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.NotizAlu, "Alu"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.NotizSilber, "Silber"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.NotizGold, "Gold"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.NotizPlatin, "Platin"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.NotizZink, "Zink"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.NotizZinn, "Zink"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.NotizGummi, "Gummi"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.NotizKadmium, "Kadmium"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.NotizMagnesium, "Magnesium"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.NotizMessing, "Messing"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.NotizNickel, "Nickel"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.NotizWolfram, "Wolfram"))
+        Me.Add(New clsZeilentyp(clsAuftrag_DEL_Notierung.TypDELNotizMaterialien.Blei, "Blei"))
+        Me.Add(New clsZeilentyp(clsAuftrag_DEL_Notierung.TypDELNotizMaterialien.Alu, "Alu"))
+        Me.Add(New clsZeilentyp(clsAuftrag_DEL_Notierung.TypDELNotizMaterialien.Silber, "Silber"))
+        Me.Add(New clsZeilentyp(clsAuftrag_DEL_Notierung.TypDELNotizMaterialien.Gold, "Gold"))
+        Me.Add(New clsZeilentyp(clsAuftrag_DEL_Notierung.TypDELNotizMaterialien.Platin, "Platin"))
+        Me.Add(New clsZeilentyp(clsAuftrag_DEL_Notierung.TypDELNotizMaterialien.Zink, "Zink"))
+        Me.Add(New clsZeilentyp(clsAuftrag_DEL_Notierung.TypDELNotizMaterialien.Zinn, "Zink"))
+        Me.Add(New clsZeilentyp(clsAuftrag_DEL_Notierung.TypDELNotizMaterialien.Gummi, "Gummi"))
+        Me.Add(New clsZeilentyp(clsAuftrag_DEL_Notierung.TypDELNotizMaterialien.Kadmium, "Kadmium"))
+        Me.Add(New clsZeilentyp(clsAuftrag_DEL_Notierung.TypDELNotizMaterialien.Magnesium, "Magnesium"))
+        Me.Add(New clsZeilentyp(clsAuftrag_DEL_Notierung.TypDELNotizMaterialien.Messing, "Messing"))
+        Me.Add(New clsZeilentyp(clsAuftrag_DEL_Notierung.TypDELNotizMaterialien.Nickel, "Nickel"))
+        Me.Add(New clsZeilentyp(clsAuftrag_DEL_Notierung.TypDELNotizMaterialien.Wolfram, "Wolfram"))
         ' Adds an extra entry only when the instance is constructed on the day this check
         ' matches. The list's length and contents therefore depend on the current date, so
         ' code must not rely on a fixed count.
         If Date.Today.Month = 4 AndAlso Date.Today.Day = 1 Then
-            Me.Add(New clsZeilentyp(AuftragPositionsarten.Kryptonit, "Kryptonit"))
+            Me.Add(New clsZeilentyp(clsAuftrag_DEL_Notierung.TypDELNotizMaterialien.Kryptonit, "Kryptonit"))
         End If
 
     End Sub
@@ -63,10 +63,10 @@ Public Class clsUnterposZeilentypCollection
     Inherits ObjectModel.ObservableCollection(Of clsZeilentyp)
     'Stunden,Sonderleistung oder auch Position möglich
     Public Sub New()
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.Position, "Position"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.Sonderleistung, "Sonderleistung"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.Stundenlohn, "Stundenlohn"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.ArbeitswertFür, "Arbeitswert"))
+        Me.Add(New clsZeilentyp(AuftragPositionsarten.Z_Pos, "Position"))
+        Me.Add(New clsZeilentyp(AuftragPositionsarten.Z_Fremdleistung, "Sonderleistung"))
+        Me.Add(New clsZeilentyp(AuftragPositionsarten.Z_StundenLohn, "Stundenlohn"))
+        Me.Add(New clsZeilentyp(AuftragPositionsarten.Z_Arbeitswert, "Arbeitswert"))
 
     End Sub
 End Class
@@ -78,6 +78,19 @@ Public Class clsZeilentypCollection
     ''' Declared without a return type, so callers get Object. Entries are searched in insertion
     ''' order and the first match wins. An unknown type yields an empty string, not an error.
     ''' </summary>
+    ''' <summary>Adds the entry Nr with its label, replacing an entry with the same number.</summary>
+    Public Sub AddZeilentyp(ByVal Nr As Integer, ByVal Bez As String)
+        RemoveNr(Nr)
+        Me.Add(New clsZeilentyp(Nr, Bez))
+    End Sub
+
+    ''' <summary>Removes the entries with the number Nr.</summary>
+    Public Sub RemoveNr(ByVal Nr As Integer)
+        For Each Z In Me.Where(Function(E) E.ZeilentypInteger = Nr).ToList
+            Me.Remove(Z)
+        Next
+    End Sub
+
     Function Bezeichnung(Zeilentyp As AuftragPositionsarten)
         For Each Z In Me
             If Z.Zeilentyp = Zeilentyp Then Return Z.Bezeichnung
@@ -87,22 +100,22 @@ Public Class clsZeilentypCollection
     Public Sub New()
         ' Insertion order is the order the entries appear in bound lists. It is also the
         ' search order used by Bezeichnung.
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.Position, "Position"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.Titel, "Titel"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.Los, "Los"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.Abschnitt, "Abschnitt"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.Hauptabschnitt, "Hauptabschnitt"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.Sonderleistung, "Sonderleistung"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.Stundenlohn, "Stundenlohn"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.ArbeitswertFür, "Arbeitswert"))
+        Me.Add(New clsZeilentyp(AuftragPositionsarten.Z_Pos, "Position"))
+        Me.Add(New clsZeilentyp(AuftragPositionsarten.Z_Titel, "Titel"))
+        Me.Add(New clsZeilentyp(AuftragPositionsarten.Z_Los, "Los"))
+        Me.Add(New clsZeilentyp(AuftragPositionsarten.Z_Abschnitt, "Abschnitt"))
+        Me.Add(New clsZeilentyp(AuftragPositionsarten.Z_Hauptabschnitt, "Hauptabschnitt"))
+        Me.Add(New clsZeilentyp(AuftragPositionsarten.Z_Fremdleistung, "Sonderleistung"))
+        Me.Add(New clsZeilentyp(AuftragPositionsarten.Z_StundenLohn, "Stundenlohn"))
+        Me.Add(New clsZeilentyp(AuftragPositionsarten.Z_Arbeitswert, "Arbeitswert"))
 
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.ZuschlagAbschlagProzent, "%Zu-/Abschlag"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.ZuschlagAbschlagDM, "EUR Zu-/Abschlag"))
+        Me.Add(New clsZeilentyp(AuftragPositionsarten.Z_Zuschlag, "%Zu-/Abschlag"))
+        Me.Add(New clsZeilentyp(AuftragPositionsarten.Z_EUR_Zuschlag, "EUR Zu-/Abschlag"))
 
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.ZuschlagSumme, "Summe"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.NeueSeite, "Neue Seite"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.Leerzeile, "Leerzeile"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.Textbaustein, "Textbaustein"))
+        Me.Add(New clsZeilentyp(AuftragPositionsarten.Z_ZwischenSumme, "Summe"))
+        Me.Add(New clsZeilentyp(AuftragPositionsarten.Z_Seitenvorschub, "Neue Seite"))
+        Me.Add(New clsZeilentyp(AuftragPositionsarten.Z_Leerzeilen, "Leerzeile"))
+        Me.Add(New clsZeilentyp(AuftragPositionsarten.Z_Textbaustein, "Textbaustein"))
     End Sub
 End Class
 
@@ -288,16 +301,16 @@ End Class
 Public Class clsStundenlohnKalkVarianten
     Inherits ObjectModel.ObservableCollection(Of clsZeilentyp)
     Public Sub New()
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.Standartstundenlohebene, "% Gemeinkosten wie bei Lohnminutenkalkulation"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.MitPersonalkostentabelle, "Selbstkosten wie bei Lohnminutenkalkulation"))
+        Me.Add(New clsZeilentyp(clsProjekauftragKalkulationVorgaben.TypStundenLohnKalkart.GemeinkostenWieBeiLohnminuten, "% Gemeinkosten wie bei Lohnminutenkalkulation"))
+        Me.Add(New clsZeilentyp(clsProjekauftragKalkulationVorgaben.TypStundenLohnKalkart.SelbstkostenWieBeiLohnminuten, "Selbstkosten wie bei Lohnminutenkalkulation"))
     End Sub
 End Class
 Public Class clsKUEKostenartVarianten
     Inherits ObjectModel.ObservableCollection(Of clsZeilentyp)
     Public Sub New()
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.Standardkostenart, "Lohn"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.sonstigesMaterial, "Material"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.AusgangsRe, "Ausgangsrechnung"))
-        Me.Add(New clsZeilentyp(AuftragPositionsarten.Sonderwartung, "Sonderwartung"))
+        Me.Add(New clsZeilentyp(Kostenueberwachung.Datenzugriff.TypKostenüberwachungKostenarten.Lohn, "Lohn"))
+        Me.Add(New clsZeilentyp(Kostenueberwachung.Datenzugriff.TypKostenüberwachungKostenarten.Material, "Material"))
+        Me.Add(New clsZeilentyp(Kostenueberwachung.Datenzugriff.TypKostenüberwachungKostenarten.Abschlagszahlung, "Ausgangsrechnung"))
+        Me.Add(New clsZeilentyp(Kostenueberwachung.Datenzugriff.TypKostenüberwachungKostenarten.Sonderwartung, "Sonderwartung"))
     End Sub
 End Class

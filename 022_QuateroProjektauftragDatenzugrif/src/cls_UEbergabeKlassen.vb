@@ -719,7 +719,7 @@ Public Class clsProgParameterÜbergabe
             ' Single quotes in the ID are doubled so the value stays inside the SQL literal.
             Select_Statement = "SELECT * FROM TmpProgParameter" & " WHERE ProgID='" & Replace(Value, "'", "''") & "'"
 
-            dtstProgPara = evrovanProjektauftrag.OpenDataset(objCon, Select_Statement)
+            dtstProgPara = evrovanProjektauftrag.OpenDataset(SqlConnect.GetSqlCon, Select_Statement)
             objCol = New Collection
             For Each rowPara In dtstProgPara.Tables(0).Rows
                 ' Keyed by ParaName without regard to case. A name that appears twice for the

@@ -94,13 +94,13 @@ Partial Public Class evrovanProjektauftrag
 
         ' Each flag is added at most once, so the sum holds only the chosen options; with no
         ' choice flInfo stays at its default.
-        If KurzTextÜbernehmen Then flInfo += TypPositionKopieroptionen.ObjektNamenÜbernehmen
+        If KurzTextÜbernehmen Then flInfo += TypPositionKopieroptionen.KurztextUebernehmen
 
 
-        If LohnminutenÜbernehmen Then flInfo += TypPositionKopieroptionen.LohnStundenÜbernehmen
+        If LohnminutenÜbernehmen Then flInfo += TypPositionKopieroptionen.LohnUebernehmen
 
 
-        If MaterialÜbernehmen Then flInfo += TypPositionKopieroptionen.MaterialKostenArtikelÜbernehmen
+        If MaterialÜbernehmen Then flInfo += TypPositionKopieroptionen.MaterialUebernehmen
 
         ReadFromArtikelObj(objSource, Unterartikel, Dateilinks, Rohstoffe, objDest, flInfo,
                            VorhandeneUPosErhalten, VorhandeneDateilinksErhalten, VorhandeneUPosWerteErhalten)

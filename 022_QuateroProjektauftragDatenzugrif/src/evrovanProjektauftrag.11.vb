@@ -106,13 +106,13 @@ Partial Public Class evrovanProjektauftrag
             If HKZ <> "" And BestellNr <> "" Then
                 Dim ASuch As New Artikel.Suchen.Suche
                 With ASuch
-                    .AufrufVonModul = Artikel.Daten.ArtikelSuchenStored.eAufrufModule.NurWarenkorb
+                    .AufrufVonModul = Artikel.Daten.ArtikelSuchenStored.eAufrufModule.Artikel
                     .HKZ = HKZ
-                    .SuchIndex = Artikel.Daten.ArtikelSuche.SuchIndexe.ArtikelVKBarcode
+                    .SuchIndex = Artikel.Daten.ArtikelSuche.SuchIndexe.cnstEuroArtikelNr
                     .LangTextLesen = False
                     .RohstoffeLesen = True
                     .Suchbegriff = BestellNr
-                    .Suchart = Artikel.Daten.ArtikelSuchenStored.enumSuchRichtung.SuchExakt
+                    .Suchart = Artikel.Daten.ArtikelSuchenStored.enumSuchRichtung.Exakt
                     .PreisPerBeruecksichtigen = True
                     .StartSatzSuche(False)
                     ' A hit counts only if HKZ and BestellNr both match exactly.
@@ -292,13 +292,13 @@ Err_LaumZuordnen:
             If HKZ <> "" And BestellNr <> "" Then
                 Dim ASuch As New Artikel.Suchen.Suche
                 With ASuch
-                    .AufrufVonModul = Artikel.Daten.ArtikelSuchenStored.eAufrufModule.NurWarenkorb
+                    .AufrufVonModul = Artikel.Daten.ArtikelSuchenStored.eAufrufModule.Artikel
                     .HKZ = HKZ
-                    .SuchIndex = Artikel.Daten.ArtikelSuche.SuchIndexe.ArtikelVKBarcode
+                    .SuchIndex = Artikel.Daten.ArtikelSuche.SuchIndexe.cnstEuroArtikelNr
                     .LangTextLesen = False
                     .RohstoffeLesen = True
                     .Suchbegriff = BestellNr
-                    .Suchart = Artikel.Daten.ArtikelSuchenStored.enumSuchRichtung.SuchExakt
+                    .Suchart = Artikel.Daten.ArtikelSuchenStored.enumSuchRichtung.Exakt
                     .PreisPerBeruecksichtigen = True
                     .StartSatzSuche(False)
                     If ASuch.ArtikelSatz Is Nothing = False AndAlso .AnzahlSaetze > 0 AndAlso ASuch.ArtikelSatz.HKZ = HKZ AndAlso ASuch.ArtikelSatz.BestellNr = BestellNr Then

@@ -81,7 +81,7 @@ Partial Public Class evrovanProjektauftrag
 		Cmd.Connection = SqlConnect.GetSqlConNeu()
 		Cmd.CommandText = "AB_Pos_InitAVIF_Check"
 		Cmd.CommandType = CommandType.StoredProcedure
-		Cmd.Parameters.Add(New SqlClient.SqlParameter("@ProgID", Globals.ProgID))
+		Cmd.Parameters.Add(New SqlClient.SqlParameter("@ProgID", App.Globals.ProgID))
 		Cmd.Parameters.Add(New SqlClient.SqlParameter("@AuftragNr", AuftragNr))
 		Cmd.Parameters.Add(New SqlClient.SqlParameter("@SonstKey", SonstKey))
 		Cmd.Parameters.Add(New SqlClient.SqlParameter("@AuftragStatus", AuftragStatus))

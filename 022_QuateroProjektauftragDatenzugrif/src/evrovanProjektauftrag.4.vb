@@ -26,7 +26,7 @@ Partial Public Class evrovanProjektauftrag
 		Dim SqlC As New SqlClient.SqlCommand("AB_DEL_AuftragKomplett", SqlConnect.GetSqlCon())
 
 		' Without the delete right nothing is removed and False is returned.
-		Dim Ret As Boolean = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.RegieAuftragLöschen, True)
+		Dim Ret As Boolean = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Auftragsbearbeitung_Löschen, True)
 		If Ret Then
 			SqlC.CommandType = CommandType.StoredProcedure
 			SqlC.Parameters.Add("@AuftragNr", SqlDbType.VarChar, 10)

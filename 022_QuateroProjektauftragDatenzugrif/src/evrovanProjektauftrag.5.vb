@@ -78,7 +78,7 @@ Partial Public Class evrovanProjektauftrag
         ' This runs before the address is read, so it uses the MwSt the new row holds at this
         ' point. The address Gegenkonto, or the recomputed account below, replaces it.
         AuftragDr.GegenKonto = AB_SetGegenkonto(TypAuftragStatus.StatusSchlußRechnung, AuftragDr.MwSt)
-        AuftragDr.UST = (Globals.MwstVollFaktor * 100)
+        AuftragDr.UST = (App.Globals.MwstVollFaktor * 100)
 
         AuftragDr.Hauswährung = CShort(Waehrung.GetHauswaehrung.GetWKZID(1))
         AuftragDr.Druckwährung = CShort(Waehrung.GetDruckwaehrung.GetWKZID(1))
@@ -265,7 +265,7 @@ Partial Public Class evrovanProjektauftrag
                 ' contains the $SchlusstextAusAdresse$ placeholder, matched without regard to
                 ' case. The customer payment text replaces the template completely.
                 If InStr(tmpSchlussText, "$SchlusstextAusAdresse$", CompareMethod.Text) = 0 AndAlso SchlußTxt <> "" Then
-                    tmpSchlussText = UtilString.ConcatStrings(New String() {SchlußTxt, vbCrLf, tmpSchlussText}, Globals)
+                    tmpSchlussText = UtilString.ConcatStrings(New String() {SchlußTxt, vbCrLf, tmpSchlussText}, App.Globals)
                 End If
                 If ZahlungsTxt <> "" Then
                     tmpZahlText = ZahlungsTxt

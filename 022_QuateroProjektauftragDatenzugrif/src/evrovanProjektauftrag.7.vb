@@ -240,7 +240,7 @@ Partial Public Class evrovanProjektauftrag
         dr = Inhalt.Tables(0).Rows(0)
         ' Options at or below Ignorieren leave the address untouched. Customer and postal
         ' address have no null or zero check, unlike site and owner.
-        If AdrKundeKopieren > TypProjektAdrKopieroption.Ignorieren Then
+        If AdrKundeKopieren > TypProjektAdrKopieroption.NichtKopieren Then
             If AdrKundeKopieren = TypProjektAdrKopieroption.KopierenÜberschreiben Then
                 cmdAdrLösch.Parameters("@Nummer").Value = dr("AdrKunde")
                 cmdAdrLösch.ExecuteNonQuery()
@@ -254,7 +254,7 @@ Partial Public Class evrovanProjektauftrag
                 CopyAdressdaten(AdrKundeKopieren, QuellCon, ZielCon, dr("AdrKunde"), QuellAuftragNr, ZielAuftragNr, LetztEingegebeneAdrNummer, Feldliste, cAuftragAdrGruppe_Adresse1Orginal, AdressenTab)
             End If
         End If
-        If AdrProjektKopieren > TypProjektAdrKopieroption.Ignorieren AndAlso _
+        If AdrProjektKopieren > TypProjektAdrKopieroption.NichtKopieren AndAlso _
            Not IsDBNull(dr("AdrBaustelle")) AndAlso dr("AdrBaustelle") > 0 Then
 
             If AdrProjektKopieren = TypProjektAdrKopieroption.KopierenÜberschreiben Then
@@ -268,7 +268,7 @@ Partial Public Class evrovanProjektauftrag
                 CopyAdressdaten(AdrProjektKopieren, QuellCon, ZielCon, dr("AdrBaustelle"), QuellAuftragNr, ZielAuftragNr, LetztEingegebeneAdrNummer, Feldliste, cAuftragAdrGruppe_Adresse2Orginal, AdressenTab)
             End If
         End If
-        If AdrBauherrKopieren > TypProjektAdrKopieroption.Ignorieren AndAlso _
+        If AdrBauherrKopieren > TypProjektAdrKopieroption.NichtKopieren AndAlso _
            Not IsDBNull(dr("AdrBetreiber")) AndAlso dr("AdrBetreiber") > 0 Then
             If AdrBauherrKopieren = TypProjektAdrKopieroption.KopierenÜberschreiben Then
                 cmdAdrLösch.Parameters("@Nummer").Value = dr("AdrBetreiber")
@@ -281,7 +281,7 @@ Partial Public Class evrovanProjektauftrag
                 CopyAdressdaten(AdrBauherrKopieren, QuellCon, ZielCon, dr("AdrBetreiber"), QuellAuftragNr, ZielAuftragNr, LetztEingegebeneAdrNummer, Feldliste, cAuftragAdrGruppe_Adresse3Orginal, AdressenTab)
             End If
         End If
-        If AdrPostanschriftKopieren > TypProjektAdrKopieroption.Ignorieren Then
+        If AdrPostanschriftKopieren > TypProjektAdrKopieroption.NichtKopieren Then
 
             If AdrPostanschriftKopieren = TypProjektAdrKopieroption.KopierenÜberschreiben Then
                 cmdAdrLösch.Parameters("@Nummer").Value = dr("AdrAuftragAnschrift")

@@ -56,16 +56,16 @@ Partial Public Class evrovanProjektauftrag
                 VorText = .Item("VText").ToString()
                 SchlussText = .Item("sText").ToString()
                 ZahlText = .Item("ZText").ToString()
-                If IsRTFText(VorText) Then
+                If UtilString.IsRTFText(VorText) Then
                     ' The 8 characters are "\par }" (6) plus vbCrLf (2). A text ending in "...\par
                     ' }" & vbCrLf ends in "...}" afterwards, so no empty paragraph is printed
                     ' after the text.
                     If Right(VorText, 8) = "\par }" & vbCrLf Then VorText = Left(VorText, Len(VorText) - 8) + "}"
                 End If
-                If IsRTFText(SchlussText) Then
+                If UtilString.IsRTFText(SchlussText) Then
                     If Right(SchlussText, 8) = "\par }" & vbCrLf Then SchlussText = Left(SchlussText, Len(SchlussText) - 8) + "}"
                 End If
-                If IsRTFText(ZahlText) Then
+                If UtilString.IsRTFText(ZahlText) Then
                     If Right(ZahlText, 8) = "\par }" & vbCrLf Then ZahlText = Left(ZahlText, Len(ZahlText) - 8) + "}"
                 End If
             End With

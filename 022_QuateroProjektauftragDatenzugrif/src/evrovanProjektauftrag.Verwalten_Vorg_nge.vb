@@ -513,9 +513,9 @@ Partial Public Class evrovanProjektauftrag
         ' And evaluates both sides, so the setting is read even when nothing was printed. Only one
         ' branch runs, both lock the quote the same way, and with both settings False nothing
         ' happens.
-        If GetVorgabewert(AuftragVorgabenKeys.AngebotNachDruckSperren, False) And WurdeGeradeGedruckt Then
+        If VorgabeBool.GetVorgabewert(AuftragVorgabenKeys.AngebotNachDruckSperren, False) And WurdeGeradeGedruckt Then
             AB_RechnungÄndern(Con, AuftragNr, "", "AngebotGesperrt", True, False)
-        ElseIf GetVorgabewert(AuftragVorgabenKeys.AngebotNachWechselnInAuftragSperren, False) And WechselInStatusAuftrag Then
+        ElseIf VorgabeBool.GetVorgabewert(AuftragVorgabenKeys.AngebotNachWechselnInAuftragSperren, False) And WechselInStatusAuftrag Then
             AB_RechnungÄndern(Con, AuftragNr, "", "AngebotGesperrt", True, False)
         End If
     End Sub

@@ -1763,7 +1763,7 @@ Partial Public Class tblAuftrag
                     ByVal ME_inNeueZeile As Boolean,  _
                     ByVal MengeInPaketen As Boolean,  _
                     ByVal STLBKeyDrucken As Boolean,  _
-                    ByVal VorgabeMinutenWahl As Byte,  _
+                    ByVal VorgabeMinutenWahl As String,  _
                     ByVal SBAutomatischAbziehen As Boolean,  _
                     ByVal AnzahlDeckblattSeiten As Short,  _
                     ByVal ExterneBemerkung As String,  _
@@ -1789,7 +1789,7 @@ Partial Public Class tblAuftrag
                     ByVal RTFAlsANSIDrucken As Boolean,  _
                     ByVal VertretenDurch_Kunde As String,  _
                     ByVal VertretenDurch_Anschrift As String,  _
-                    ByVal InAuftragGewechselt As Boolean,  _
+                    ByVal InAuftragGewechselt As Date,  _
                     ByVal AngebotGesperrt As Boolean,  _
                     ByVal RundungVerwenden As Boolean,  _
                     ByVal Wechselkurs As Double,  _
@@ -2263,7 +2263,7 @@ Partial Public Class tblAuftrag
             Me.Columns.Add(Me.columnMengeInPaketen)
             Me.columnSTLBKeyDrucken = New System.Data.DataColumn("STLBKeyDrucken", GetType(Boolean), Nothing, System.Data.MappingType.Element)
             Me.Columns.Add(Me.columnSTLBKeyDrucken)
-            Me.columnVorgabeMinutenWahl = New System.Data.DataColumn("VorgabeMinutenWahl", GetType(Byte), Nothing, System.Data.MappingType.Element)
+            Me.columnVorgabeMinutenWahl = New System.Data.DataColumn("VorgabeMinutenWahl", GetType(String), Nothing, System.Data.MappingType.Element)
             Me.Columns.Add(Me.columnVorgabeMinutenWahl)
             Me.columnSBAutomatischAbziehen = New System.Data.DataColumn("SBAutomatischAbziehen", GetType(Boolean), Nothing, System.Data.MappingType.Element)
             Me.Columns.Add(Me.columnSBAutomatischAbziehen)
@@ -2315,7 +2315,7 @@ Partial Public Class tblAuftrag
             Me.Columns.Add(Me.columnVertretenDurch_Kunde)
             Me.columnVertretenDurch_Anschrift = New System.Data.DataColumn("VertretenDurch_Anschrift", GetType(String), Nothing, System.Data.MappingType.Element)
             Me.Columns.Add(Me.columnVertretenDurch_Anschrift)
-            Me.columnInAuftragGewechselt = New System.Data.DataColumn("InAuftragGewechselt", GetType(Boolean), Nothing, System.Data.MappingType.Element)
+            Me.columnInAuftragGewechselt = New System.Data.DataColumn("InAuftragGewechselt", GetType(Date), Nothing, System.Data.MappingType.Element)
             Me.Columns.Add(Me.columnInAuftragGewechselt)
             Me.columnAngebotGesperrt = New System.Data.DataColumn("AngebotGesperrt", GetType(Boolean), Nothing, System.Data.MappingType.Element)
             Me.Columns.Add(Me.columnAngebotGesperrt)
@@ -2376,6 +2376,8 @@ Partial Public Class tblAuftrag
             Me.Constraints.Add(New System.Data.UniqueConstraint("Constraint1", New System.Data.DataColumn() {Me.columnAuftragNr}, true))
             Me.columnAuftragNr.AllowDBNull = false
             Me.columnAuftragNr.Unique = true
+            Me.columnStatus.DefaultValue = 0
+            Me.columnMwSt.DefaultValue = 1
         End Sub
         
         Public Function NewAuftragRow() As AuftragRow
@@ -4016,10 +4018,10 @@ Partial Public Class tblAuftrag
             End Set
         End Property
         
-        Public Property VorgabeMinutenWahl() As Byte
+        Public Property VorgabeMinutenWahl() As String
             Get
                 Try 
-                    Return CType(Me(Me.tableAuftrag.VorgabeMinutenWahlColumn),Byte)
+                    Return CType(Me(Me.tableAuftrag.VorgabeMinutenWahlColumn),String)
                 Catch e As System.InvalidCastException
                     Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
                 End Try
@@ -4354,10 +4356,10 @@ Partial Public Class tblAuftrag
             End Set
         End Property
         
-        Public Property InAuftragGewechselt() As Boolean
+        Public Property InAuftragGewechselt() As Date
             Get
                 Try 
-                    Return CType(Me(Me.tableAuftrag.InAuftragGewechseltColumn),Boolean)
+                    Return CType(Me(Me.tableAuftrag.InAuftragGewechseltColumn),Date)
                 Catch e As System.InvalidCastException
                     Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
                 End Try

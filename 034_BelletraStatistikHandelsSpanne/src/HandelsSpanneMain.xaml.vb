@@ -20,10 +20,10 @@ Public Class HandelsSpanneMain : Inherits EvrovanWindow
         If Quatero.Basis.Datentypen.UtilString.IsStringLeer(_ProgIn.RegistryFirma) Then
             _ProgIn.RegistryFirma = "dordeRel-Buch"
             Quatero.Basis.Registry.RegistryStr.RegistryFirma = "dordeRel-Buch"
-            Quatero.Basis.App.Softwarehaus = Belletra.Basis.Softwarehaeuser.Belletra
+            Quatero.Basis.App.Softwarehaus = Quatero.Basis.Datentypen.BaseSoftwarehausOption.Belletra
         Else
             Quatero.Basis.Registry.RegistryStr.RegistryFirma = _ProgIn.RegistryFirma
-            Quatero.Basis.App.Softwarehaus = Belletra.Basis.Softwarehaeuser.Belletra
+            Quatero.Basis.App.Softwarehaus = Quatero.Basis.Datentypen.BaseSoftwarehausOption.Belletra
         End If
         Call System.Windows.Forms.Application.EnableVisualStyles()
         Call _ProgIn.Init()

@@ -66,6 +66,10 @@ Public Class evrovanProjektauftrag
         AuftragAnzahlung = 14
         Werbemittel = 15
         Archiv = 16
+        ' A project's settlement offer and a declined offer, which the print engine's posting asks
+        ' about.
+        Abrechnungsangebot = 17
+        Angebotsabsage = 18
         ' Project counterparts of Regie documents for printing, continuing the steps of 10.
         ProjektArbeitsauftrag = 90
         ProjektSammelrechnung = 100
@@ -85,6 +89,14 @@ Public Class evrovanProjektauftrag
         gebuchter_Festauftrag = 302
         gebuchter_Spontanauftrag = 303
         Pinnwand_Auftrag = 304
+        ' States of the project order's position tables: the search and time lists, the
+        ' deletion and temporary copies, and lines lent or sold as sub positions.
+        StatusSuche = 1001
+        StatusStunden = 1002
+        PosLöschung = 1003
+        PosTemp = 1004
+        StatusÜberlassungAsUnterpos = 1005
+        StatusVerkaufAsUnterpos = 1006
     End Enum
 
     ''' <summary>
@@ -997,6 +1009,122 @@ Fehler:
         Eventualpos = 200
         Alternativpos = 210
         Positionsattribut = 220
+
+        ''' <summary>
+        ''' Line kinds of the project order (022) with no twin above: calculation, closing, report,
+        ''' GAEB and conversion kinds. None marks no kind chosen.
+        ''' </summary>
+        None = -1
+        AbschlagsRechnungGegenrechnung = 400
+        Abschluss = 401
+        AngebotsVorgaengerPos = 402
+        Angebotsende = 403
+        Anhang = 404
+        ArbeitswertumlageEP = 405
+        ArbeitszeitPosition = 406
+        AuftragAbschluss = 407
+        EVENTUAL_SUMME = 408
+        FremdleistungszeileAlsLohnposition = 409
+        Grundinfo = 410
+        Gruppe = 411
+        HauptAnfang = 412
+        Heizungslabel = 413
+        Inhalt = 414
+        Kleinteil = 415
+        Konstrukt = 416
+        KopfTextZuschlagPos = 417
+        KopfWerte = 418
+        Kopfposition = 419
+        Kundenanzahlung = 420
+        LOHN_GESAMT = 421
+        LOHN_ZIGF_ODER_AW = 422
+        LeistungLV = 423
+        Lohn_1 = 424
+        Lohnposition = 425
+        Lohnzusatzposition = 426
+        Maschine = 427
+        Material = 428
+        Material2 = 429
+        MaterialAnfordern_Stückliste = 430
+        MaterialPos = 431
+        MultiplikatorZuschlagszeile = 432
+        PaketBereinigt = 433
+        PaketEinzelpreisAnzeigen = 434
+        Pauschalposition = 435
+        PositionenMitOhnePreis = 436
+        Preisanfrage = 437
+        ROHSTOFFZUSCHLAG = 438
+        RabattPosition = 439
+        Regiebericht_Arbeit = 440
+        Regiebericht_Fremdleistung = 441
+        Regiebericht_Leistung = 442
+        Regiebericht_Material = 443
+        Regiebericht_Summe = 444
+        RegiebetragMehrwertsteuer = 445
+        RegiebetragNetto = 446
+        ReparaturenHauptposition = 447
+        SeitenendsummeÜbertrag = 448
+        SonderVerkaufZeile = 449
+        Spezialposition = 450
+        SumFremdleistungZeile = 451
+        SummeSubpositionen = 452
+        TextFürAufmaß = 453
+        Tätigkeit = 454
+        Ueberschrift = 455
+        Verbrauch = 456
+        ZWISCHENSUMME_MAT = 457
+        Zuschlag_mit_Basis_ = 458
+        Zuschlag_ohne_Berechnung = 459
+        Zwischentext = 460
+        apaGAEBVoBedarfsposition = 461
+        apaGAEBVoGesamtBetrag = 462
+        apaStandard = 463
+        LohnMinDirekt = 464
+        Minuten = 465
+        Überschrift_Fett = 466
+        PaketEnde = 467
+        Hierarchie = 468
+        Einzelposition = 469
+        Gebührensatzposition = 470
+        Kopfdaten = 471
+        ''' <summary>
+        ''' Choices of the project order's option lists (cls_Startdaten), stored as numbers: the
+        ''' material/labour split (input bits 1, 2, 3; output bits 4, 8, 16), the debtor match (0 ask,
+        ''' 1 match, 2 not), the carry-over print bits (1 print, 2 per title), the package, final sum,
+        ''' order number, text and file-link kinds.
+        ''' </summary>
+        Kein = 0
+        MaterialLohnGetrennt = 1
+        MaterialLohnGetrenntHierarchie = 2
+        Ohne = 3
+        MaterialLohnKummuliert = 4
+        nurMaterialKummuliert = 8
+        nurLohnKummuliert = 16
+        AbgleichenMitRueckfrage = 0
+        Abgleichen = 1
+        NichtAbgleichen = 2
+        DruckenNein = 0
+        DruckenJa = 1
+        DruckenTitelInfo = 3
+        PaketMitUnterpositionenAberOhneEinzelartikel = 1
+        PaketMitUnterpositionen = 2
+        PaketMitEinzelBeschreibungen = 3
+        NettoAus = 1
+        ReinerBetragDr = 2
+        ReinerBetragDr13b = 3
+        BestellNrArtikelNr = 0
+        ArtikelNrBestellNr = 1
+        BestellNr = 2
+        ArtikelNr = 3
+        Langtext = 0
+        Bemerkung1 = 1
+        Bemerkung2 = 2
+        BemerkungBestellt = 3
+        BemerkungSbest = 4
+        BemerkungRealisiert = 5
+        TextRTF = 0
+        BildDatei = 1
+        SonstigeDateiTyp = 2
 
         ''' <summary>
         ''' These alias Z_Titel and Z_Hauptabschnitt. Types 10 to 40 are the hierarchy levels used

@@ -26,7 +26,15 @@ Public Class evrovanProjektauftragTabelle
         ' "[Auftrag]" becomes "[#Auftrag]", a temp table local to this connection's session.
         Return "[#" & Mid(TabellenName, 2, TabellenName.Length)
     End Function
-    Public Sub TempTabelle_UpdateLfdZaehler(ByVal Con As SqlClient.SqlConnection, ByVal ZielDB As String)
+    ''' <summary>True when the table's temporary copy (GetTempName) stands in the connection's session.</summary>
+    Public Function TempTableExists(ByVal Con As SqlClient.SqlConnection) As Boolean
+        Using Com As New SqlClient.SqlCommand("SELECT OBJECT_ID(@Name)", Con)
+            Com.Parameters.AddWithValue("@Name", "tempdb.." & Mid(GetTempName(), 2, GetTempName().Length - 2))
+            Return Not IsDBNull(Com.ExecuteScalar())
+        End Using
+    End Function
+
+    Public Sub TempTabelle_UpdateLfdZaehler(ByVal Con As SqlClient.SqlConnection, Optional ByVal ZielDB As String = "")
 
         Dim Com As New SqlClient.SqlCommand
 

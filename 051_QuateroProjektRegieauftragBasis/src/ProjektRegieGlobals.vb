@@ -89,6 +89,21 @@ Public Class ProjektRegieGlobals
         AmEndeEinfügenUndUmnummerieren = 4096 '&H1000
         OptionFügeKapitelAnUeberschrift = 8192 '&H2000
         VonProjekt_Rechnung_nach_Gutschrift = 16384 '&H4000
+        ' Project order copy flags: price, mean wage, order number, quantity, alternatives, the
+        ' position's data, heating label, sub positions and notes, and how the copy is placed.
+        MitOhneEP = 32768 '&H8000
+        MittelwertLohnEK_Anwenden = 65536 '&H10000
+        HkZ_BstrNrübernehmen = 131072 '&H20000
+        Mengeübernehmen = 262144 '&H40000
+        MitAlternativ = 524288 '&H80000
+        Daten = 1048576 '&H100000
+        Heatinglabel = 2097152 '&H200000
+        Unterpositionen = 4194304 '&H400000
+        DELNotizen = 8388608 '&H800000
+        ReplaceAll = 16777216 '&H1000000
+        BC_Löschen = 33554432 '&H2000000
+        UseTargetPositionenCollection = 67108864 '&H4000000
+        OhneDateilinks = 134217728 '&H8000000
 
         'Alle direkt kopierten Spalten
         AllesKopieren = ZuGrKopieren + MultiVonQuelleKopieren + PreisProLohnminKopieren + KurztextUebernehmen + MaterialUebernehmen + LohnUebernehmen + DateilinksKopieren + LangtextUebernehmen + NACHTRKZ_Uebernehmen

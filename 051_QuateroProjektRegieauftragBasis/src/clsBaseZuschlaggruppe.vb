@@ -5,7 +5,7 @@ Imports Quatero.Basis.Datentypen
 ''' </summary>
 Public Class clsBaseZuschlaggruppe
     Inherits clsBaseDatenhandling
-    Private objRow As DataRow
+    Public objRow As DataRow
 
     Public Overridable Property Nummer As String
         Get

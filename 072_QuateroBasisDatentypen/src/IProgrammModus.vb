@@ -4,6 +4,8 @@
 Public Enum BaseSoftwarehausOption
     Evrovan
     QuaveTix
+    ''' <summary>The book-trade programs (LiBraS, statistics).</summary>
+    Belletra
 End Enum
 
 Public Interface IProgrammModus

@@ -51,6 +51,10 @@ Public Class ComboBox_UmsatzArt
         MyBase.SelectedValuePath = "Nummer"
     End Sub
 End Class
+Public Class clsAnzeigeArten_Stru
+    Property Art As String
+    Property Nummer As Integer
+End Class
 Public Class clsUmsatzArten_Stru
     Property Art As String
     Property Nummer As Integer

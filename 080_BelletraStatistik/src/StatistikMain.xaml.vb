@@ -27,14 +27,14 @@ Partial Public Class StatistikMain
         If _ProgIn.RegistryFirma Is Nothing Then
             _ProgIn.RegistryFirma = "dordeRel-Buch"
             Quatero.Basis.Registry.RegistryStr.RegistryFirma = "dordeRel-Buch"
-            Quatero.Basis.App.Softwarehaus = Quatero.Basis.App.Softwarehaus.Belletra
+            Quatero.Basis.App.Softwarehaus = Quatero.Basis.Datentypen.BaseSoftwarehausOption.Belletra
         Else
             Quatero.Basis.Registry.RegistryStr.RegistryFirma = _ProgIn.RegistryFirma
-            Quatero.Basis.App.Softwarehaus = Quatero.Basis.App.Softwarehaus.Belletra
+            Quatero.Basis.App.Softwarehaus = Quatero.Basis.Datentypen.BaseSoftwarehausOption.Belletra
         End If
         System.Windows.Forms.Application.EnableVisualStyles()
         _ProgIn.Init()
-        ProgPfad.LokalerPfad = IO.Path.GetDirectoryName(Quatero.Basis.Registry.RegistryStr.GetSetting(Quatero.Basis.Registry.RegistrySection.Directory, "ProgrammMDE"))  'Lokalen Pfad setzen
+        App.ProgPfad.LokalerPfad = IO.Path.GetDirectoryName(Quatero.Basis.Registry.RegistryStr.GetSetting(Quatero.Basis.Registry.RegistrySection.Directory, "ProgrammMDE"))  'Lokalen Pfad setzen
         Me.InitializeComponent()
 
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.

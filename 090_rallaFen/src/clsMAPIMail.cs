@@ -32,7 +32,7 @@ namespace rallaFen
     {
       // Only the message fields are set here; MailCC and MailBCC are accepted but never used, and
       // any recipient or attachment beyond index 0 is ignored.
-      MAPIMessages objMAPIMailSink = (MAPIMessages) Activator.CreateInstance(Type.GetTypeFromCLSID(new Guid("20C62CAB-15DA-101B-B9A8-444553540000")));
+      MAPIMessages objMAPIMailSink = new MAPIMessages();
       // Must run after StartEMailProg, since the message borrows that session; a null objMAPI
       // throws here.
       objMAPIMailSink.SessionID = this.objMAPI.SessionID;
@@ -89,7 +89,7 @@ namespace rallaFen
 
     public override bool StartEMailProg()
     {
-      this.objMAPI = (MAPISession) Activator.CreateInstance(Type.GetTypeFromCLSID(new Guid("20C62CA0-15DA-101B-B9A8-444553540000")));
+      this.objMAPI = new MAPISession();
       this.objMAPI.SignOn();
       return true;
     }

@@ -18,10 +18,13 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),
          Global.System.Configuration.DefaultSettingValueAttribute("")>
-        Public ReadOnly Property DBConnect() As String
+        Public Property DBConnect() As String
             Get
                 Return CType(Me("DBConnect"), String)
             End Get
+            Set(value As String)
+                Me("DBConnect") = value
+            End Set
         End Property
     End Class
 

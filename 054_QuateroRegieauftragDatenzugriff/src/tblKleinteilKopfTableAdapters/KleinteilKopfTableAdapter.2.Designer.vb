@@ -181,6 +181,15 @@ Namespace tblKleinteilKopfTableAdapters
             Me.Adapter.Fill(dataTable)
             Return dataTable
         End Function
+
+        ''' <summary>The small orders booked to a project (command 3).</summary>
+        Public Overloads Overridable Function GetDataByProjektNummer(ByVal ProjektNummer As String) As tblKleinteilKopf.KleinteilKopfDataTable
+            Me.Adapter.SelectCommand = Me.CommandCollection(3)
+            Me.Adapter.SelectCommand.Parameters(0).Value = If(ProjektNummer, CType(Global.System.DBNull.Value, Object))
+            Dim dataTable As tblKleinteilKopf.KleinteilKopfDataTable = New tblKleinteilKopf.KleinteilKopfDataTable()
+            Me.Adapter.Fill(dataTable)
+            Return dataTable
+        End Function
     End Class
     
 End Namespace
