@@ -796,18 +796,18 @@ Konvert:
                                     Case EvrovanDataGridViewSaveOption.SaveAll
                                         colRef.DisplayIndex = colPar.DisplayIndex
                                         colRef.Visible = colPar.Visible
-                                        colRef.Width = colPar.ColumnWidth
+                                        colRef.Width = Math.Max(colPar.ColumnWidth, colRef.MinimumWidth)
 
                                     Case EvrovanDataGridViewSaveOption.SaveColWidth
-                                        colRef.Width = colPar.ColumnWidth
+                                        colRef.Width = Math.Max(colPar.ColumnWidth, colRef.MinimumWidth)
 
                                     Case EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
                                         colRef.DisplayIndex = colPar.DisplayIndex
-                                        colRef.Width = colPar.ColumnWidth
+                                        colRef.Width = Math.Max(colPar.ColumnWidth, colRef.MinimumWidth)
 
                                     Case EvrovanDataGridViewSaveOption.SaveColWidthAndVisible
                                         colRef.Visible = colPar.Visible
-                                        colRef.Width = colPar.ColumnWidth
+                                        colRef.Width = Math.Max(colPar.ColumnWidth, colRef.MinimumWidth)
 
                                 End Select
 

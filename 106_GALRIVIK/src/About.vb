@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports System.IO
 Imports ObjectHandler
 Imports System.Math
-Imports combit.ListLabel16
+Imports combit.ListLabel25
 
 Public Class About
     ''' <summary>

@@ -29,23 +29,23 @@ Partial Public Class Artikel_Filter : Inherits EvrovanForm
 
         ' A region without a Case leaves SearchIndex_Filter empty.
         Select Case ObjectHandler.Grunddaten.AmazonZugang.Region
-            Case TRegion.amzUS
+            Case AmazonRegion.USA
                 For i = 0 To amazon_us_indizes.Length - 1
                     SearchIndex_Filter.Items.Add(amazon_us_indizes(i))
                 Next
-            Case TRegion.amzUK
+            Case AmazonRegion.UK
                 For i = 0 To amazon_uk_indizes.Length - 1
                     SearchIndex_Filter.Items.Add(amazon_uk_indizes(i))
                 Next
-            Case TRegion.amzFR
+            Case AmazonRegion.Frankreich
                 For i = 0 To amazon_fr_indizes.Length - 1
                     SearchIndex_Filter.Items.Add(amazon_fr_indizes(i))
                 Next
-            Case TRegion.amzDE
+            Case AmazonRegion.Deutschland
                 For i = 0 To amazon_de_indizes.Length - 1
                     SearchIndex_Filter.Items.Add(amazon_de_indizes(i))
                 Next
-            Case TRegion.amzIT
+            Case AmazonRegion.Italien
                 For i = 0 To amazon_it_indizes.Length - 1
                     SearchIndex_Filter.Items.Add(amazon_it_indizes(i))
                 Next
@@ -370,8 +370,5 @@ Partial Public Class Artikel_Filter : Inherits EvrovanForm
 
 #End Region
 
-#Region "Public Property'to Public Variables' used"
-    Public Property Suchbegriff() As String
-#End Region
 
 End Class

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 Imports System.Data.OleDb
-Imports combit.ListLabel16
+Imports combit.ListLabel25
 Imports System.Data.SqlClient
 
 

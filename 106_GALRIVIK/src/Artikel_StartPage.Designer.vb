@@ -65,7 +65,7 @@ Partial Class Artikel_StartPage
         Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = Nothing
-        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.Keine_Speicherung
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.EvrovanSplitContainer1.TabIndex = 1
         '
         'subform_Artikel

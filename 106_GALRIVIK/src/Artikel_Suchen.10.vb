@@ -12,7 +12,7 @@ Partial Public Class Artikel_Suchen
         Try
             ' Shutdown continues even if closing the databases fails.
             Searchhandler.CloseAllDatabases(True)
-            killAllThreads()
+            ThreadHandler.killAllThreads()
 
         Catch ex As Exception
 
@@ -23,7 +23,7 @@ Partial Public Class Artikel_Suchen
         ' This second call is not redundant: if CloseAllDatabases throws, the call inside the Try
         ' above is skipped, so threads are stopped here in every case. It runs after the temporary
         ' articles are saved.
-        killAllThreads()
+        ThreadHandler.killAllThreads()
 
         Try
             sfhSuchErgebnis.SubForm.Close()
@@ -230,7 +230,7 @@ Partial Public Class Artikel_Suchen
         If Grunddaten.Allgemein.ErgebisseLoeschenBeiFilterLeeren Then
             ' Running searches are stopped first. Otherwise background threads could refill the
             ' lists right after they are cleared.
-            If checkAllThreadsStoppedBool() = False Then
+            If ThreadHandler.checkAllThreadsStoppedBool() = False Then
                 sucheAnhalten(True)
             End If
 
@@ -240,7 +240,7 @@ Partial Public Class Artikel_Suchen
 
             SubFormSetzen(True, False)
 
-            InfoLeisteSetzen("Ergebnisse wurden gelöscht. (Löschen von Ergebnissen beim leeren der Filter ist aktiv", Quatero.Basis.Classes.HinweisTyp.Ok)
+            InfoLeisteSetzen("Ergebnisse wurden gelöscht. (Löschen von Ergebnissen beim leeren der Filter ist aktiv", HinweisTyp.Ok)
         End If
 
         ' The form is focused first so the focus request on the search box also works when the
@@ -466,13 +466,13 @@ Partial Public Class Artikel_Suchen
 
     Private Sub cmd_Bratavan_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmd_Bratavan.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then
-            Dim bratavanPopup As New Classes.clsPopUpGALRIVIK
+            Dim bratavanPopup As New clsPopUpGALRIVIK
             bratavanPopup.initBratavanPopup(SuchAnbieter, False)
         End If
     End Sub
     Private Sub cmd_KOE_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmd_KOE.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then
-            Dim koePopUp As New Classes.clsPopUpGALRIVIK
+            Dim koePopUp As New clsPopUpGALRIVIK
             koePopUp.initKOEPopup(SuchAnbieter)
         End If
     End Sub
@@ -617,7 +617,7 @@ Partial Public Class Artikel_Suchen
         ' A non-empty cart can only be parked. Parked carts are offered only while the current
         ' cart is empty.
         If ArtikelHandler.Warenkorb.Count > 0 Then
-            popMenue.AddItem("Einparken", AddressOf km)
+            popMenue.AddItem("Einparken", AddressOf ArtikelHandler.Einparken)
             showPopUp = True
         Else
             Dim files As String() = IO.Directory.GetFiles(IO.Path.GetDirectoryName(ObjectHandler.Grunddaten.Allgemein.SpeicherpfadWarenkorb))
@@ -652,7 +652,7 @@ Partial Public Class Artikel_Suchen
     End Sub
 
     Private Sub GefälltMirToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GefälltMirToolStripMenuItem.Click
-        Dim objWeb As New Classes.clsWeb(Me, objUtil)
+        Dim objWeb As New clsWeb(Me, objUtil)
         objWeb.showWebsite("http://www.facebook.com/example.page", False)
     End Sub
 End Class

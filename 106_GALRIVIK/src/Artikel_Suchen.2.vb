@@ -8,11 +8,6 @@ Partial Public Class Artikel_Suchen
     Inherits Quatero.Basis.Forms.EvrovanForm
 
     ''' <summary>
-    ''' Auto-property that holds Nothing until assigned. Code reading it before any grid has been
-    ''' stored gets no grid.
-    ''' </summary>
-    Public Property lastSelectedDataGrid As System.Windows.Forms.DataGridView
-    ''' <summary>
     ''' False until set, as the Boolean default.
     ''' </summary>
     Public Property EkPreiseAnzeigen As Boolean

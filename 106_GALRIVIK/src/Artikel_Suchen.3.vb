@@ -134,7 +134,7 @@ Partial Public Class Artikel_Suchen
         MyBase.New()
         InitializeComponent()
         ' Only this constructor loads the saved grid options for grdNotizZettel.
-        objUtil.LoadEvrovanDatagridOptions(grdNotizZettel, Quatero.Controls.EvrovanDataGridViewSaveOption.notset)
+        objUtil.LoadEvrovanDatagridOptions(grdNotizZettel, Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll)
         objUtil.initFont(grdWarenkorb)
         objUtil.initFont(grdNotizZettel)
     End Sub

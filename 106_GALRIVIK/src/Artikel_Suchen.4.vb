@@ -13,7 +13,7 @@ Imports System.Globalization
 Partial Public Class Artikel_Suchen
     Inherits EvrovanForm
 
-    Public Sub ToogleSuche(ByVal sender As Object, ByVal e As System.EventArgs, Optional ByVal mitSucheBeiAlle As Boolean = True, Optional forceSuche As Boolean = False)
+    Public Sub ToogleSuche(ByVal sender As Object, ByVal e As System.EventArgs, Optional ByVal mitSucheBeiAlle As Boolean = True, Optional forceSuche As Boolean = False) Handles cmd_AbeBooks.Click, cmd_Alle.Click, cmd_Amazon.Click, cmd_Booklooker.Click, cmd_Buchfreund.Click, cmd_KNV.Click, cmd_KNVBG.Click, cmd_KOE.Click, cmd_Libras.Click, cmd_Umbreit.Click, cmd_VLB.Click, cmd_VLB_Schulbuch.Click
 
         ' Leaving the start page first switches to the configured standard view and rebuilds the
         ' subform, so the filter below is applied to a real result view.
@@ -175,7 +175,7 @@ Partial Public Class Artikel_Suchen
                 DetailSucheAnstossen(Suchbegriff.Text, False, manuell)
 
                 'Verlauf speichern
-                list_SearchHistory.Items.Insert(0, Core.Basis.clsBaseFunctions.nz(Replace(Suchbegriff.Text, " UND ", " "), ""))
+                list_SearchHistory.Items.Insert(0, clsBaseFunctions.nz(Replace(Suchbegriff.Text, " UND ", " "), ""))
             Else
                 InfoLeisteSetzen("Es wurde keine aktive Datenbank gefunden. Suche kann nicht fortgesetzt werden.", HinweisTyp.Vorsicht)
                 btnSuchen.Enabled = True
@@ -402,7 +402,7 @@ Partial Public Class Artikel_Suchen
             m_MitLeeremFormStart = True 'StadardWert immer beim Start ist das Maskenformat leer
 
             sfh_ArtikelFilter.SubForm = ObjectHandler.getNewArtikel_Filter
-            PopUp.PopUpBilder = App.Bilder.ImageListMenueImage
+            Quatero.Basis.FormsCore.PopUpCore.PopUpBilder = Quatero.Basis.App.Bilder.ImageListMenueImage
 
             'Kleines Edelweiss anzeigen lassen!
             PopUp.PopUpBilder.Images.Add("edelweiss", My.Resources.edelweiss)

@@ -132,7 +132,7 @@ Partial Public Class Artikel_Suchen
         End If
 
         ' All grids are emptied first, so an empty source leaves every view blank.
-        ClearAllDataGrids()
+        clsBaseFunctions.ClearAllDataGrids()
 
         Try
 
@@ -208,7 +208,7 @@ Partial Public Class Artikel_Suchen
             RequestSource = ListArtikel
         End If
 
-        ClearAllDataGrids()
+        clsBaseFunctions.ClearAllDataGrids()
 
         Try
 
@@ -336,6 +336,15 @@ Partial Public Class Artikel_Suchen
 
         ' Repaints the navigator at once instead of waiting for the next paint message.
         SuchAnbieter.Update()
+    End Sub
+
+    ''' <summary>
+    ''' The form that the search threads call through setHighlight: one supplier button shows its
+    ''' count, and the total on cmd_Alle is recomputed.
+    ''' </summary>
+    Public Sub highlightAnzahlGefunden(ByRef cmd As System.Windows.Forms.ToolStripButton, ByVal Anzahl As Integer)
+        highlightSpecified(cmd, Anzahl)
+        highlightAnzahlGefunden(False)
     End Sub
 
     Private Sub CountNichtDoppelteISBN()

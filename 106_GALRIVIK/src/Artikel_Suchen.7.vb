@@ -42,7 +42,7 @@ Partial Public Class Artikel_Suchen
                 ' curRow ends up as the current cell.
                 For spalte = 0 To Me.grdNotizZettel.Columns.Count - 1
                     If Me.grdNotizZettel.Columns(spalte).Visible Then
-                        Me.grdNotizZettel.CurrentCell = Me.grdNotizZettel()(spalte, curRow)
+                        Me.grdNotizZettel.CurrentCell = Me.grdNotizZettel()(spalte, CInt(curRow))
                     Else
                         Continue For
                     End If
@@ -94,7 +94,7 @@ Partial Public Class Artikel_Suchen
 
                 For spalte = 0 To Me.grdWarenkorb.Columns.Count - 1
                     If Me.grdWarenkorb.Columns(spalte).Visible Then
-                        Me.grdWarenkorb.CurrentCell = Me.grdWarenkorb()(spalte, curRow)
+                        Me.grdWarenkorb.CurrentCell = Me.grdWarenkorb()(spalte, CInt(curRow))
                     Else
                         Continue For
                     End If

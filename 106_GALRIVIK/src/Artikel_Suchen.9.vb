@@ -21,9 +21,9 @@ Partial Public Class Artikel_Suchen
                         ' throws here. The Catch then skips the rest, so no context menu appears
                         ' for such cells.
                         InternetSuchbegriff = grdWarenkorb.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString
-                        popup.AddItem("Alle Artikel in Notizzettel verschieben", "PfeilLinks", New System.EventHandler(AddressOf AlleWarenkorbInNotizzettel))
-                        popup.AddItem("Markierte Artikel in Notizzettel verschieben", "PfeilLink", New System.EventHandler(AddressOf MarkierteWarenkorbInNotizzettel))
-                        popup.AddItem("Artikel in Notizzettel verschieben", "PfeilLinks", New System.EventHandler(AddressOf WarenkorbInNotizzettel))
+                        popup.AddItem("Alle Artikel in Notizzettel verschieben", "PfeilLinks", New System.EventHandler(AddressOf WarenKorbGesamtInNotizzettel))
+                        popup.AddItem("Markierte Artikel in Notizzettel verschieben", "PfeilLink", New System.EventHandler(AddressOf WarenkorbMarkiertInNotizzettel))
+                        popup.AddItem("Artikel in Notizzettel verschieben", "PfeilLinks", New System.EventHandler(AddressOf WarenkorbInNotiz))
                         popup.AddItemSeperator()
                         popup.AddItem("Artikel entfernen", "loeschen", New System.EventHandler(AddressOf btnWarenkorbPosWeg_Click))
                         popup.AddItem("Warenkorb leeren", "loeschen", New System.EventHandler(AddressOf btnWarenkorbClear_Click))
@@ -32,26 +32,26 @@ Partial Public Class Artikel_Suchen
 
                         Dim pmiExport = New Quatero.Basis.Forms.PopUpMenuItem("Exportfunktionen")
                         popup.AddItemMenue(pmiExport)
-                        pmiExport.AddItem("Export (Standard)", "Datentransfer", New System.EventHandler(AddressOf objExport.ExportiereVorlagedatei))
-                        pmiExport.AddItem("Export (TXT-Format)", "Datentransfer", New System.EventHandler(AddressOf objExport.ExportiereTXT))
-                        pmiExport.AddItem("Export (XML-Format)", "Datentransfer", New System.EventHandler(AddressOf objExport.ExportiereXML))
+                        pmiExport.AddItem("Export (Standard)", "Datentransfer", New System.EventHandler(AddressOf objExport.ExportWarenkorb))
+                        pmiExport.AddItem("Export (TXT-Format)", "Datentransfer", New System.EventHandler(AddressOf objExport.ExportTXT))
+                        pmiExport.AddItem("Export (XML-Format)", "Datentransfer", New System.EventHandler(AddressOf objExport.ExportXML))
 
                         ' Order items appear only when orders are activated. Entering order data
                         ' for all articles also needs the internal order program.
                         If Grunddaten.SettingsOrder.ActivateOrders Then
                             If (Grunddaten.SettingsOrder.UseGalrivikBestellprogramm) Then
-                                popup.AddItem("Bestelldaten für alle Artikel Eintragen", New System.EventHandler(AddressOf objExport.featTestOrderMenge))
+                                popup.AddItem("Bestelldaten für alle Artikel Eintragen", New System.EventHandler(AddressOf objExport.BestelldatenFuerAlleUebernehmenWarenkorb))
                             End If
                             popup.AddItem("Bestellen (externes Bestellprogramm, F7)", New System.EventHandler(AddressOf BestellenViaF7))
                         End If
                         Dim pmiDruck = New Quatero.Basis.Forms.PopUpMenuItem("Druckfunktionen")
                         popup.AddItemMenue(pmiDruck)
-                        pmiDruck.AddItem("Schnelldruck", "Drucken", New System.EventHandler(AddressOf druckWarenkorbSchritt0))
-                        pmiDruck.AddItem("Gesamte Warenkorbliste ausdrucken", "Drucken", New System.EventHandler(AddressOf druckWarenkorbSchritt1))
-                        pmiDruck.AddItem("Artikeldetails ausdrucken", "Drucken", New System.EventHandler(AddressOf druckWarenkorbSchritt2))
+                        pmiDruck.AddItem("Schnelldruck", "Drucken", New System.EventHandler(AddressOf printQuickWarenkorb))
+                        pmiDruck.AddItem("Gesamte Warenkorbliste ausdrucken", "Drucken", New System.EventHandler(AddressOf printWarenkorbListe))
+                        pmiDruck.AddItem("Artikeldetails ausdrucken", "Drucken", New System.EventHandler(AddressOf printWarenkorbArtikeldetails))
                         Dim funktion = New Quatero.Basis.Forms.PopUpMenuItem("Sonderfunktionen")
                         popup.AddItemMenue(funktion)
-                        funktion.AddItem("Artikel aus ISBN Stapel eintragen", "Datentransfer", New System.EventHandler(AddressOf WarenkorbZuISBN))
+                        funktion.AddItem("Artikel aus ISBN Stapel eintragen", "Datentransfer", New System.EventHandler(AddressOf showISBNStapel))
                         funktion.AddItem("Warenkorb als Stapeldatei exportieren", New System.EventHandler(AddressOf exportISBNListWarenkorb))
                         funktion.AddItem("Notizzettelliste als Excel-Datei exportieren", New System.EventHandler(AddressOf exportWarenkorbToExcel))
                         ' LiBraS sales are offered only when LiBraS or its stock server is enabled
@@ -123,29 +123,29 @@ Partial Public Class Artikel_Suchen
                     ' If the clicked cell is a header or empty, the exception lands in the Catch
                     ' below and no menu is shown.
                     InternetSuchbegriff = grdNotizZettel.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString
-                    popup.AddItem("Alle Artikel in Warenkorb verschieben", "PfeilRechts", New System.EventHandler(AddressOf AlleNotizzettelInWarenkorb))
-                    popup.AddItem("Artikel in Warenkorb verschieben", "PfeilRechts", New System.EventHandler(AddressOf NotizzettelInWarenkorb))
-                    popup.AddItem("Markierte Artikel in Warenkorb verschieben", "PfeilRechts", New System.EventHandler(AddressOf MarkierteNotizzettelInWarenkorb))
+                    popup.AddItem("Alle Artikel in Warenkorb verschieben", "PfeilRechts", New System.EventHandler(AddressOf AlleNotizenInWarenkorb))
+                    popup.AddItem("Artikel in Warenkorb verschieben", "PfeilRechts", New System.EventHandler(AddressOf NotizInWarenkorb))
+                    popup.AddItem("Markierte Artikel in Warenkorb verschieben", "PfeilRechts", New System.EventHandler(AddressOf MarkierteNotizenInWarenkorb))
                     popup.AddItem("Bestandsabfrage starten", New System.EventHandler(AddressOf checkBestaendeNotizzettel))
                     popup.AddItemSeperator()
                     ' Remove and clear are offered only while the notes list is unprotected.
                     If Not isNotizzettelProtected() Then
                         popup.AddItem("Artikel entfernen", "loeschen", New System.EventHandler(AddressOf btnNotizWeg_Click))
-                        popup.AddItem("Notizzettel leeren", "loeschen", New System.EventHandler(AddressOf deleteNotizzettel))
+                        popup.AddItem("Notizzettel leeren", "loeschen", New System.EventHandler(AddressOf btnNotizClear_Click))
                     End If
                     Dim pmiExport = New Quatero.Basis.Forms.PopUpMenuItem("Exportfunktionen")
                     popup.AddItemMenue(pmiExport)
-                    pmiExport.AddItem("Artikel direkt in die Warenwirtschaft exportieren", "Datentransfer", New System.EventHandler(AddressOf ExportNotizzettel))
-                    pmiExport.AddItem("Markierte Artikel direkt in die Warenwirtschaft exportieren", "Datentransfer", New System.EventHandler(AddressOf ExportMarkierteNotizzettel))
-                    pmiExport.AddItem("Alle Artikel direkt in die Warenwirtschaft exportieren", "Datentransfer", New System.EventHandler(AddressOf ExportAlleNotizzettel))
+                    pmiExport.AddItem("Artikel direkt in die Warenwirtschaft exportieren", "Datentransfer", New System.EventHandler(AddressOf NotizInWWS))
+                    pmiExport.AddItem("Markierte Artikel direkt in die Warenwirtschaft exportieren", "Datentransfer", New System.EventHandler(AddressOf MarkierteNotizenInWWS))
+                    pmiExport.AddItem("Alle Artikel direkt in die Warenwirtschaft exportieren", "Datentransfer", New System.EventHandler(AddressOf AlleNotizenInWWS))
                     Dim pmiDruck = New Quatero.Basis.Forms.PopUpMenuItem("Druckfunktionen")
                     popup.AddItemMenue(pmiDruck)
-                    pmiDruck.AddItem("Schnelldruck", "Drucken", New System.EventHandler(AddressOf druckNotizzettelSchritt0))
-                    pmiDruck.AddItem("Gesamte Notizzettelliste ausdrucken", "Drucken", New System.EventHandler(AddressOf druckNotizzettelSchritt1))
-                    pmiDruck.AddItem("Markierte Artikel als Notizzettelliste drucken", "Drucken", New System.EventHandler(AddressOf druckNotizzettelMarkedSchritt1))
+                    pmiDruck.AddItem("Schnelldruck", "Drucken", New System.EventHandler(AddressOf printQuickNotizliste))
+                    pmiDruck.AddItem("Gesamte Notizzettelliste ausdrucken", "Drucken", New System.EventHandler(AddressOf printNotizliste))
+                    pmiDruck.AddItem("Markierte Artikel als Notizzettelliste drucken", "Drucken", New System.EventHandler(AddressOf printMarkedNotizliste))
                     pmiDruck.AddItemSeperator()
-                    pmiDruck.AddItem("Artikeldetails ausdrucken", "Drucken", New System.EventHandler(AddressOf druckNotizzettelSchritt2))
-                    pmiDruck.AddItem("Markierte Artikel als Artikeldetailseiten drucken", "Drucken", New System.EventHandler(AddressOf druckNotizzettelMarkedSchritt2))
+                    pmiDruck.AddItem("Artikeldetails ausdrucken", "Drucken", New System.EventHandler(AddressOf printNotizzettelArtikeldetails))
+                    pmiDruck.AddItem("Markierte Artikel als Artikeldetailseiten drucken", "Drucken", New System.EventHandler(AddressOf printMarkedNotizArtikel))
                     Dim funktion = New Quatero.Basis.Forms.PopUpMenuItem("Sonderfunktionen")
                     popup.AddItemMenue(funktion)
                     ' Renaming is offered only on an unprotected notes list. A protected list
@@ -161,7 +161,7 @@ Partial Public Class Artikel_Suchen
                     If cmd_GlobaleNotizzettelLaden.Visible Then
                         funktion.AddItem("Notizzettel Global verfügbar machen", New System.EventHandler(AddressOf NotizzettelMakeGlobal))
                     End If
-                    funktion.AddItem("Artikelinformationen aller Artikel aktualisieren", New System.EventHandler(AddressOf AktualisiereAlleNotizzettelArtikel))
+                    funktion.AddItem("Artikelinformationen aller Artikel aktualisieren", New System.EventHandler(AddressOf ReloadNotizzettelArtikel))
                     funktion.AddItemSeperator()
                     funktion.AddItem("Notizzettelliste als Stapeldatei exportieren", New System.EventHandler(AddressOf exportISBNListNotizzettel))
                     funktion.AddItem("Artikel in den ISBN Stapel übertragen", "Datentransfer", New System.EventHandler(AddressOf NotizInStapel))

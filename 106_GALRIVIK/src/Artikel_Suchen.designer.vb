@@ -351,7 +351,7 @@ Partial Class Artikel_Suchen
         Me.Suchbegriff.EvrovanDataBoundProzentBox = False
         Me.Suchbegriff.EvrovanFormatEnabled = False
         Me.Suchbegriff.EvrovanFormatString = "#,##0.00"
-        Me.Suchbegriff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Currency
+        Me.Suchbegriff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Suchbegriff.EvrovanOnFocusCursorOnTextEnd = False
         Me.Suchbegriff.EvrovanOnFocusTextSelected = False
         Me.Suchbegriff.EvrovanProzentAusgabeAktivieren = False
@@ -368,7 +368,7 @@ Partial Class Artikel_Suchen
         Me.btnSuchen.Location = New System.Drawing.Point(518, 14)
         Me.btnSuchen.Name = "btnSuchen"
         Me.btnSuchen.Size = New System.Drawing.Size(66, 24)
-        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnSuchen.EvrovanClickOnEnter = True
         Me.btnSuchen.EvrovanImageKey = ""
         Me.btnSuchen.TabIndex = 26
@@ -422,7 +422,7 @@ Partial Class Artikel_Suchen
         Me.btnAnsicht_Liste.Location = New System.Drawing.Point(37, 15)
         Me.btnAnsicht_Liste.Name = "btnAnsicht_Liste"
         Me.btnAnsicht_Liste.Size = New System.Drawing.Size(26, 24)
-        Me.btnAnsicht_Liste.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnAnsicht_Liste.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAnsicht_Liste.EvrovanClickOnEnter = False
         Me.btnAnsicht_Liste.EvrovanImageKey = "Listenansicht"
         Me.btnAnsicht_Liste.TabIndex = 3
@@ -435,7 +435,7 @@ Partial Class Artikel_Suchen
         Me.btnAnsicht_Spalten.Location = New System.Drawing.Point(11, 15)
         Me.btnAnsicht_Spalten.Name = "btnAnsicht_Spalten"
         Me.btnAnsicht_Spalten.Size = New System.Drawing.Size(26, 24)
-        Me.btnAnsicht_Spalten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnAnsicht_Spalten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAnsicht_Spalten.EvrovanClickOnEnter = False
         Me.btnAnsicht_Spalten.EvrovanImageKey = "Spaltenansicht"
         Me.btnAnsicht_Spalten.TabIndex = 1
@@ -459,7 +459,7 @@ Partial Class Artikel_Suchen
         Me.btnAnsicht_Einzel.Location = New System.Drawing.Point(63, 15)
         Me.btnAnsicht_Einzel.Name = "btnAnsicht_Einzel"
         Me.btnAnsicht_Einzel.Size = New System.Drawing.Size(26, 24)
-        Me.btnAnsicht_Einzel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnAnsicht_Einzel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAnsicht_Einzel.EvrovanClickOnEnter = False
         Me.btnAnsicht_Einzel.EvrovanImageKey = "Einzelansicht"
         Me.btnAnsicht_Einzel.TabIndex = 2
@@ -732,7 +732,7 @@ Partial Class Artikel_Suchen
         Me.ContainerHorizontal.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.ContainerHorizontal.EvrovanSCPanel2MinSize = 25
         Me.ContainerHorizontal.EvrovanSCSplitterRegistryKey = "ArtikelSuche_HrizontalSplitter"
-        Me.ContainerHorizontal.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.DoNotSave
+        Me.ContainerHorizontal.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.ContainerHorizontal.EvrovanSplitterLineEnabled = True
         Me.ContainerHorizontal.TabIndex = 64
         '
@@ -802,7 +802,7 @@ Partial Class Artikel_Suchen
         Me.ContainerVertikal.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.ContainerVertikal.EvrovanSCPanel2MinSize = 25
         Me.ContainerVertikal.EvrovanSCSplitterRegistryKey = "ArtikelSucher_VertikalSplitter"
-        Me.ContainerVertikal.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveAndShow
+        Me.ContainerVertikal.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.ContainerVertikal.EvrovanSplitterLineEnabled = True
         Me.ContainerVertikal.TabIndex = 65
         '
@@ -943,7 +943,7 @@ Partial Class Artikel_Suchen
         Me.grdNotizZettel.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn6)
         Me.grdNotizZettel.EvrovanDGVEditColumns = Nothing
         Me.grdNotizZettel.EvrovanDGVRegistryKey = "EvrovanForm_grdNotizZettel"
-        Me.grdNotizZettel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.DefaultCols
+        Me.grdNotizZettel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.grdNotizZettel.EvrovanDGVStyle = True
         Me.grdNotizZettel.TabIndex = 59
         '
@@ -1092,7 +1092,7 @@ Partial Class Artikel_Suchen
         Me.grdWarenkorb.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn10)
         Me.grdWarenkorb.EvrovanDGVEditColumns = Nothing
         Me.grdWarenkorb.EvrovanDGVRegistryKey = "EvrovanForm_grdWarenkorb"
-        Me.grdWarenkorb.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.DefaultCols
+        Me.grdWarenkorb.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.grdWarenkorb.EvrovanDGVStyle = True
         Me.grdWarenkorb.TabIndex = 58
         '
@@ -1278,7 +1278,7 @@ Partial Class Artikel_Suchen
         Me.EvrovanDataGridView1.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn26)
         Me.EvrovanDataGridView1.EvrovanDGVEditColumns = Nothing
         Me.EvrovanDataGridView1.EvrovanDGVRegistryKey = "grdArtikelNotizGrosseSuche"
-        Me.EvrovanDataGridView1.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NoSaving
+        Me.EvrovanDataGridView1.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.EvrovanDataGridView1.TabIndex = 59
         '
         'InfoLeiste
@@ -2000,7 +2000,7 @@ Partial Class Artikel_Suchen
         Me.EvrovanFormAutoBackColorEnabled = False
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = -173
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.Forms.UtilFormWindowSaveOption.DoNotSave
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.Forms.UtilFormWindowSaveOption.SaveNone
         Me.Text = "GALRIVIK"
         Me.grpSuchen.ResumeLayout(False)
         Me.grpSuchen.PerformLayout()

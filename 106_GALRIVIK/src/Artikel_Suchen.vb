@@ -8,7 +8,7 @@ Imports Quatero.Basis.Forms
 Imports System.Drawing.Printing
 Imports System.Web.Services.Protocols
 Imports Quatero.Controls
-Imports CombiT.ListLabel16.API
+Imports combit.ListLabel25
 Imports WMPLib
 Imports Quatero.Artikel.Specialized
 Imports GALRIVIK.Suchanbieter

@@ -120,6 +120,13 @@ Partial Public Class Artikel_Suchen_Einzel
         frm.Show()
     End Sub
 
+    ''' <summary>
+    ''' The grid sorts itself on a header click; the current article stays in view afterwards.
+    ''' </summary>
+    Private Sub grdArtikel_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles grdArtikel.ColumnHeaderMouseClick
+        If grdArtikel.CurrentRow IsNot Nothing Then grdArtikel.FirstDisplayedScrollingRowIndex = grdArtikel.CurrentRow.Index
+    End Sub
+
     Private Sub grdArtikel_SortCompare(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewSortCompareEventArgs) Handles grdArtikel.SortCompare
         ' If a value does not parse as an integer, the exception leaves Handled False, so the grid
         ' uses its default comparison for that pair.

@@ -325,7 +325,7 @@ Partial Public Class Artikel_Suchen_Einzel
     Public Sub SuchenStop() Implements IArtikel_Suchen_Unterform.SuchenStop
     End Sub
 
-    Public Sub addArticleToGrid(ByVal artikel As Quatero.Artikel.clsBaseArtikel, ByVal counter As Integer)
+    Public Sub addArticleToGrid(ByVal artikel As clsBaseArtikel, ByVal counter As Integer)
         ' Any exception ends this method and is not reported. The article may then be missing from
         ' the grid, or added without its colours, count label or re-sort.
         Try

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Data.SQLite
 
-Imports combit.ListLabel16
+Imports combit.ListLabel25
 Imports Quatero.Artikel
 Imports Quatero.Basis
 

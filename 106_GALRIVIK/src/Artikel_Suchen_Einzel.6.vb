@@ -413,7 +413,7 @@ Partial Public Class Artikel_Suchen_Einzel
 		AddHandler txt.MouseDown, AddressOf PopUpFromObject
 		AddHandler txt.KeyUp, AddressOf txtKeyUp
 		AddHandler txt.KeyDown, AddressOf txtKeyDown
-		AddHandler txt.MouseWheel, AddressOf txtMouseWheel
+		AddHandler txt.MouseWheel, AddressOf txtScroll
 
 		' A box becomes a clickable link only when withEvent is True, a name is given and the
 		' wrapped text is at most 50 characters long. Longer texts stay plain read-only text.
@@ -421,7 +421,7 @@ Partial Public Class Artikel_Suchen_Einzel
 			txt.Name = ControlName
 			txt.ForeColor = Color.DarkBlue
 			txt.Cursor = Cursors.Hand
-			AddHandler txt.Click, AddressOf txtClick
+			AddHandler txt.MouseClick, AddressOf setFilterFromObject
 		End If
 
 		Return txt

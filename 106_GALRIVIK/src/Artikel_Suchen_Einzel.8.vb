@@ -51,13 +51,13 @@ Partial Public Class Artikel_Suchen_Einzel
             ElseIf CType(sender, Control).Name.Contains("Hierarchie") Then
                 If m_CurShownArtikel.HierarchyIdentifier <> "" Then
                     Dim curPopUp As New PopUp(CType(sender, Control))
-                    curPopUp.AddItem("Hierarchie dieses Artikels abrufen", AddressOf ky)
+                    curPopUp.AddItem("Hierarchie dieses Artikels abrufen", AddressOf getHierarchie)
                     curPopUp.Show()
                 End If
             ElseIf CType(sender, Control).Name.Contains("Verlagsreihe") Then
                 If m_CurShownArtikel.Verlagsreihe <> "" Then
                     Dim curPopUp As New PopUp(CType(sender, Control))
-                    curPopUp.AddItem("Verlagsreihe abrufen", AddressOf kz)
+                    curPopUp.AddItem("Verlagsreihe abrufen", AddressOf getVerlagsreihe)
                     curPopUp.Show()
                 End If
             ElseIf CType(sender, Control).Name.Contains("URL") Then
@@ -70,9 +70,9 @@ Partial Public Class Artikel_Suchen_Einzel
                 Dim curPopUp As New PopUp(CType(sender, Control))
                 ' The item shown depends on whether the control text mentions an audiobook.
                 If sender.text.contains("Hörbuch") = True Then
-                    curPopUp.AddItem("Ich möchte dieses Hörbuch kaufen...", AddressOf la)
+                    curPopUp.AddItem("Ich möchte dieses Hörbuch kaufen...", AddressOf UmbreitOrderEbook)
                 Else
-                    curPopUp.AddItem("Ich möchte dieses Ebook kaufen...", AddressOf lb)
+                    curPopUp.AddItem("Ich möchte dieses Ebook kaufen...", AddressOf UmbreitOrderEbook)
                 End If
 
                 curPopUp.Show()
@@ -87,7 +87,7 @@ Partial Public Class Artikel_Suchen_Einzel
                 End If
             ElseIf CType(sender, Control).Name = "StichwortAllgemein" Then
                 Dim curPopUp As New PopUp(CType(sender, Control))
-                curPopUp.AddItem("Allgemeine Titelsuche starten", AddressOf lc)
+                curPopUp.AddItem("Allgemeine Titelsuche starten", AddressOf getTitelViaAllgemeinesStichwort)
                 curPopUp.Show()
 
 #End Region
@@ -316,13 +316,13 @@ Partial Public Class Artikel_Suchen_Einzel
             ' actions below.
             If CType(grdArtikel, DataGridView).SelectedRows.Count = 1 Then
 
-                curPopUp.AddItem("Artikel in den Warenkorb legen", "BuchenAuf", AddressOf ld)
+                curPopUp.AddItem("Artikel in den Warenkorb legen", "BuchenAuf", AddressOf ArtikelToWarenkorb)
 
-                curPopUp.AddItem("Artikel direkt in die Warenwirtschaft exportieren", "BuchenAuf", AddressOf le)
+                curPopUp.AddItem("Artikel direkt in die Warenwirtschaft exportieren", "BuchenAuf", AddressOf directExport)
 
-                curPopUp.AddItem("Artikel zu Notizzettel hinzufügen", "Notizen", AddressOf lf)
+                curPopUp.AddItem("Artikel zu Notizzettel hinzufügen", "Notizen", AddressOf ArtikelToNotizzettel)
 
-                curPopUp.AddItem("Bestandsabfrage starten", AddressOf lg)
+                curPopUp.AddItem("Bestandsabfrage starten", AddressOf LagerbestandHolen)
 
                 ' Creating an offer needs the offers database enabled and online permission. It is
                 ' not offered for articles that already come from the offer or wants databases.
@@ -368,9 +368,9 @@ Partial Public Class Artikel_Suchen_Einzel
                 Dim menu_Print As New Quatero.Basis.Forms.PopUpMenuItem("Druckfunktionen")
                 curPopUp.AddItemMenue(menu_Print)
 
-                menu_Print.AddItem("Schnelldruck", "Drucken", AddressOf lh)
-                menu_Print.AddItem("Artikeldetails ausdrucken", "Drucken", AddressOf li)
-                menu_Print.AddItem("Gesamte Artikelliste ausdrucken", "Drucken", AddressOf lj)
+                menu_Print.AddItem("Schnelldruck", "Drucken", AddressOf printQuickArtikelList)
+                menu_Print.AddItem("Artikeldetails ausdrucken", "Drucken", AddressOf printArtikelDetaills)
+                menu_Print.AddItem("Gesamte Artikelliste ausdrucken", "Drucken", AddressOf printArtikelList)
 
                 Dim menu_Order As New Quatero.Basis.Forms.PopUpMenuItem("Bestellfunktionen")
 
@@ -378,31 +378,31 @@ Partial Public Class Artikel_Suchen_Einzel
                 ' The first matching source decides the order item. The order submenu is added
                 ' only when one branch matches, so it never appears empty.
                 If m_CurShownArtikel.DatenbankHerkunft.Contains("Umbreit") And (m_CurShownArtikel.Produkttyp = "EBOOK" Or m_CurShownArtikel.Produkttyp = "HÖRBUCH-DOWNLOAD") Then
-                    menu_Order.AddItem("Diesen Artikel bei Umbreit als " & objStrings.CapitalizeString(m_CurShownArtikel.Produkttyp) & " bestellen", AddressOf lk)
+                    menu_Order.AddItem("Diesen Artikel bei Umbreit als " & objStrings.CapitalizeString(m_CurShownArtikel.Produkttyp) & " bestellen", AddressOf UmbreitOrderEbook)
                     curPopUp.AddItemMenue(menu_Order)
                 ElseIf m_CurShownArtikel.DatenbankHerkunft.Contains("KNV") And m_CurShownArtikel.Produkttyp = "EBOOK" Then
-                    menu_Order.AddItem("Diesen Artikel bei KNV als Ebook bestellen", AddressOf ll)
+                    menu_Order.AddItem("Diesen Artikel bei KNV als Ebook bestellen", AddressOf KNVOrderEbook)
 
                     curPopUp.AddItemMenue(menu_Order)
                 ElseIf m_CurShownArtikel.BELLETRA_AngebotsGUID <> "" AndAlso ObjectHandler.GlobaleVariablen.online_AddAndBuyAngebot Then
-                    menu_Order.AddItem("Diesen Artikel beim Anbieter kaufen", AddressOf lm)
+                    menu_Order.AddItem("Diesen Artikel beim Anbieter kaufen", AddressOf WebserviceAngebotKaufen)
 
                     curPopUp.AddItemMenue(menu_Order)
                 ElseIf m_CurShownArtikel.BELLETRA_GesuchsGUID <> "" AndAlso ObjectHandler.GlobaleVariablen.online_AddAndBuyAngebot Then
-                    menu_Order.AddItem("Diesen Artikel an den Suchenden verkaufen", AddressOf ln)
+                    menu_Order.AddItem("Diesen Artikel an den Suchenden verkaufen", AddressOf WebserviceGesuchVerkaufen)
                     curPopUp.AddItemMenue(menu_Order)
                 End If
 
                 Dim menu_Special As New Quatero.Basis.Forms.PopUpMenuItem("Sonderfunktionen")
                 curPopUp.AddItemMenue(menu_Special)
 
-                menu_Special.AddItem("Artikelliste als Stapeldatei exportieren", AddressOf lo)
+                menu_Special.AddItem("Artikelliste als Stapeldatei exportieren", AddressOf exportISBNList)
 
                 menu_Special.AddItem("Aktuelle Tabelle in eine Exceldatei exportieren", AddressOf objUtil.ExportArtikelToExcel)
                 If ObjectHandler.Grunddaten.LibrasZugang.LiBrasBenutzen Or ObjectHandler.Grunddaten.Allgemein.propUseLibrasLagerserver Then
                     ' Sales figures are listed only if the LiBraS connection is up when the menu
                     ' is built.
-                    If ObjectHandler.LiBraSSQL.ConnectOK Then menu_Special.AddItem("Artikelumsätze aus LiBraS anzeigen", AddressOf lp)
+                    If ObjectHandler.LiBraSSQL.ConnectOK Then menu_Special.AddItem("Artikelumsätze aus LiBraS anzeigen", AddressOf ArtikelUmsatzAnzeigen)
                 End If
                 If objUtil.checkStandardPopUpAktiv Then
                     objUtil.addPopUpStandardItems(curPopUp)
@@ -410,11 +410,11 @@ Partial Public Class Artikel_Suchen_Einzel
                 curPopUp.AddItemSeperator()
 
             ElseIf CType(grdArtikel, DataGridView).SelectedRows.Count > 1 Then
-                curPopUp.AddItem("Markierte Artikel in den Warenkorb legen", "BuchenAuf", AddressOf lq)
-                curPopUp.AddItem("Markierte Artikel direkt in die Warenwirtschaft exportieren", "BuchenAuf", AddressOf lr)
-                curPopUp.AddItem("Markierte Artikel zu Notizzettel hinzufügen", "Notizen", AddressOf ls)
-                curPopUp.AddItem("Markierte Artikel als Detailseiten ausdrucken", "Drucken", AddressOf lt)
-                curPopUp.AddItem("Artikelliste von markierten Artikeln ausdrucken", "Drucken", AddressOf lu)
+                curPopUp.AddItem("Markierte Artikel in den Warenkorb legen", "BuchenAuf", AddressOf ArtikelToWarenkorb)
+                curPopUp.AddItem("Markierte Artikel direkt in die Warenwirtschaft exportieren", "BuchenAuf", AddressOf directExport)
+                curPopUp.AddItem("Markierte Artikel zu Notizzettel hinzufügen", "Notizen", AddressOf ArtikelToNotizzettel)
+                curPopUp.AddItem("Markierte Artikel als Detailseiten ausdrucken", "Drucken", AddressOf printArtikelDetaills)
+                curPopUp.AddItem("Artikelliste von markierten Artikeln ausdrucken", "Drucken", AddressOf printArtikelList)
 
             End If
             curPopUp.Show()

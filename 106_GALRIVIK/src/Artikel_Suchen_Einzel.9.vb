@@ -294,7 +294,7 @@ Partial Public Class Artikel_Suchen_Einzel
             Dim objVLB As New clsVLBAPI
             objVLB.OpenDatabase()
             objVLB.curDB = SuchArt.DB_VLB
-            ThreadHandler.getSeriesThread = New Threading.Thread(AddressOf objVLB.getSeries)
+            ThreadHandler.getSeriesThread = New Threading.Thread(AddressOf objVLB.getSerienTitel)
             ' Start with an argument requires getSeries to take a single Object parameter. The
             ' identifier is passed as a String.
             ThreadHandler.getSeriesThread.Start(CType(Me.m_CurShownArtikel.SeriesIdentifier, String))
@@ -309,7 +309,7 @@ Partial Public Class Artikel_Suchen_Einzel
         ObjectHandler.MainForm.sucheAnhalten(True)
         Dim objVLB As New clsVLBAPI
         objVLB.OpenDatabase()
-        ThreadHandler.getHierarchyThread = New Threading.Thread(AddressOf objVLB.getHierarchy)
+        ThreadHandler.getHierarchyThread = New Threading.Thread(AddressOf objVLB.getSerienTitel)
         ThreadHandler.getHierarchyThread.Start(CType(Me.m_CurShownArtikel.HierarchyIdentifier, String))
         ObjectHandler.MainForm.picture_LoadWait.Visible = True
         ObjectHandler.WaitHandler.show(ObjectHandler.MainForm)
@@ -321,7 +321,7 @@ Partial Public Class Artikel_Suchen_Einzel
         ObjectHandler.MainForm.sucheAnhalten(True)
         Dim objKNV As New clsKNVAPI
         ' Unlike the series and hierarchy lookups, this starts no wait display or ThreadTimer.
-        ThreadHandler.getVerlagsreihenThread = New Threading.Thread(AddressOf objKNV.abrufenVerlagsreihe)
+        ThreadHandler.getVerlagsreihenThread = New Threading.Thread(AddressOf objKNV.getVerlagsreihe)
         ThreadHandler.getVerlagsreihenThread.Start(CType(Me.m_CurShownArtikel.Verlagsreihe, String))
     End Sub
 
@@ -351,12 +351,12 @@ Partial Public Class Artikel_Suchen_Einzel
 
     Private Sub WebserviceAngebotKaufen()
         Dim objWebservice As New clsBelletraWebserviceAPI(BelletraWebserviceSuchtyp.Angebote, "", False, False)
-        objWebservice.buyAngebot(m_CurShownArtikel, ObjectHandler.GlobaleVariablen.Online_KundenID, BelleTra.WebService.WebService.KundenGruppe.Buchhandel)
+        objWebservice.buyAngebot(m_CurShownArtikel, ObjectHandler.GlobaleVariablen.Online_KundenID, BelleTra.WebService.WebService.KundenGruppe.Galrivik)
     End Sub
 
     Private Sub WebserviceGesuchVerkaufen()
         Dim objWebservice As New clsBelletraWebserviceAPI(BelletraWebserviceSuchtyp.Gesuche, "", False, False)
-        objWebservice.sellGesuch(m_CurShownArtikel, ObjectHandler.GlobaleVariablen.Online_KundenID, BelleTra.WebService.WebService.KundenGruppe.Buchhandel)
+        objWebservice.sellGesuch(m_CurShownArtikel, ObjectHandler.GlobaleVariablen.Online_KundenID, BelleTra.WebService.WebService.KundenGruppe.Galrivik)
     End Sub
 
     Private Sub Picture_main_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Picture_main.MouseDown

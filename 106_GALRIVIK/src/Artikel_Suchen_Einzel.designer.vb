@@ -238,7 +238,7 @@ Partial Class Artikel_Suchen_Einzel
         Me.grdArtikel.EvrovanDGVEditColumns = Nothing
         Me.grdArtikel.EvrovanDGVMoveNextFirstCellOnEnter = True
         Me.grdArtikel.EvrovanDGVRegistryKey = "EvrovanForm_grdArtikel"
-        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.AnySaveOption
+        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdArtikel.EvrovanDGVStyle = True
         Me.grdArtikel.TabIndex = 57
         '
@@ -844,7 +844,7 @@ Partial Class Artikel_Suchen_Einzel
         Me.Detaill_PDF.EvrovanDataBoundProzentBox = False
         Me.Detaill_PDF.EvrovanFormatEnabled = False
         Me.Detaill_PDF.EvrovanFormatString = "#,##0.00"
-        Me.Detaill_PDF.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.[Decimal]
+        Me.Detaill_PDF.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Detaill_PDF.EvrovanOnFocusCursorOnTextEnd = False
         Me.Detaill_PDF.EvrovanOnFocusTextSelected = False
         Me.Detaill_PDF.EvrovanProzentAusgabeAktivieren = False
@@ -1081,7 +1081,7 @@ Partial Class Artikel_Suchen_Einzel
         Me.cntHaupt.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.cntHaupt.EvrovanSCPanel2MinSize = 25
         Me.cntHaupt.EvrovanSCSplitterRegistryKey = "ArtikelGrosseSuche_EinzelAnsicht_Splitter"
-        Me.cntHaupt.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SplitterDistance
+        Me.cntHaupt.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.cntHaupt.EvrovanSplitterLineEnabled = True
         Me.cntHaupt.TabIndex = 59
         '
@@ -1148,7 +1148,7 @@ Partial Class Artikel_Suchen_Einzel
         Me.EvrovanFormBackupTop = -3
         Me.EvrovanFormContorlsEnabledOption.ControlsEnabled = False
         Me.EvrovanFormControlsEnabledSetzen = True
-        Me.EvrovanFormModul = Quatero.Basis.Forms.EvrovanFormModul.Artikel
+        Me.EvrovanFormModul = Quatero.Basis.FormsCore.EvrovanFormModul.Artikel
         Me.Text = "Detaillansicht"
         CType(Me.grdArtikel, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.bNavArtikel, System.ComponentModel.ISupportInitialize).EndInit()

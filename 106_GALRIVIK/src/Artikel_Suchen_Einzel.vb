@@ -112,7 +112,7 @@ Partial Public Class Artikel_Suchen_Einzel
     ''' null delegate. Because it is a public field, outside code can still replace it or set it to
     ''' Nothing.
     ''' </summary>
-    Public LoadArtikelData As Delegate_LoadArtikelData = AddressOf kp
+    Public LoadArtikelData As Delegate_LoadArtikelData = AddressOf showArtikel
 #End Region
 
 #Region "Delegates der Eigenschaften"
@@ -124,7 +124,7 @@ Partial Public Class Artikel_Suchen_Einzel
     ''' </summary>
     Public lastSelectedRowIndex As Long
 
-    Private _GridsInSuchfensterAktualisieren As Quatero.Artikel.ArtikelSuche.ArtikelSuchFenster_Evrovan.GridsInSuchFenster
+    Private _GridsInSuchfensterAktualisieren As GridsInSuchFenster
     Private _Suchbegriff As String
     Private _MakroNummer As String
     Private _FreierSqlCode As String

@@ -58,17 +58,24 @@ Partial Public Class Artikel_Suchen_Liste
 
         AddHandler grdArtikel.ColumnHeaderMouseClick, AddressOf grdArtikel_ColumnHeaderMouseClick
     End Sub
+    ''' <summary>
+    ''' The grid sorts itself on a header click; the current article stays in view afterwards.
+    ''' </summary>
+    Private Sub grdArtikel_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs)
+        If grdArtikel.CurrentRow IsNot Nothing Then grdArtikel.FirstDisplayedScrollingRowIndex = grdArtikel.CurrentRow.Index
+    End Sub
+
     Private Sub grdArtikel_ColumnDisplayIndexChanged(sender As Object, e As DataGridViewColumnEventArgs) Handles grdArtikel.ColumnDisplayIndexChanged
         If fireColumnOrderEvent Then
             objUtil.saveEvrovanDatagridOptions(grdArtikel, 0)
         End If
     End Sub
-    Private _GridsInSuchfensterAktualisieren As Quatero.Artikel.ArtikelSuche.ArtikelSuchFenster_Evrovan.GridsInSuchFenster
-    Public Property GridsInSuchfensterAktualisieren() As Quatero.Artikel.ArtikelSuche.ArtikelSuchFenster_Evrovan.GridsInSuchFenster Implements IArtikel_Suchen_Unterform.GridsInSuchfensterAktualisieren
+    Private _GridsInSuchfensterAktualisieren As GridsInSuchFenster
+    Public Property GridsInSuchfensterAktualisieren() As GridsInSuchFenster Implements IArtikel_Suchen_Unterform.GridsInSuchfensterAktualisieren
         Get
             Return _GridsInSuchfensterAktualisieren
         End Get
-        Set(ByVal value As Quatero.Artikel.ArtikelSuche.ArtikelSuchFenster_Evrovan.GridsInSuchFenster)
+        Set(ByVal value As GridsInSuchFenster)
             _GridsInSuchfensterAktualisieren = value
         End Set
     End Property
@@ -340,8 +347,8 @@ Partial Public Class Artikel_Suchen_Liste
             Try
                 ' Only the first character is examined. "12/0/0" reads as 1 and is coloured,
                 ' "0/5/0" reads as 0 and is not. A non-digit first character skips the colouring.
-                If IsNumeric(Left(artikel.MengeAufLager, 1)) AndAlso
-                    CInt(Left(artikel.MengeAufLager, 1)) > 0 Then
+                If IsNumeric(Strings.Left(artikel.MengeAufLager, 1)) AndAlso
+                    CInt(Strings.Left(artikel.MengeAufLager, 1)) > 0 Then
                     grdArtikel.Rows(grdArtikel.Rows.Count - 1).DefaultCellStyle.ForeColor =
                         Color.FromArgb(Grunddaten.Allgemein.Color_GesucheAmLager)
                     ' Subtracting 20 from the packed ARGB value lowers only the blue byte,

@@ -20,7 +20,7 @@ Public Class Artikel_Suchen_SlideShow
 
     Public ReadOnly Property SelektionAktiv() As Boolean
         Get
-            Dim s_control As Artikel.Controls.SlideShowArtikel
+            Dim s_control As SlideShowArtikel
             For Each s_control In Me.Flow_SlideShow.Controls
                 If s_control.zurWeiterverarbeitungMarkiert Then
                     Return True
@@ -35,7 +35,7 @@ Public Class Artikel_Suchen_SlideShow
     ''' </summary>
     Public Sub addArticle(ByVal artikel As clsBaseArtikel, ByVal count As Integer)
         Try
-            Me.Flow_SlideShow.Controls.Add(New Artikel.Controls.SlideShowArtikel(artikel, Me, objUtil))
+            Me.Flow_SlideShow.Controls.Add(New SlideShowArtikel(artikel, Me, objUtil))
             Me.Update()
         Catch ex As Exception
 
@@ -46,7 +46,7 @@ Public Class Artikel_Suchen_SlideShow
     ''' Affects only the tiles present now. Tiles added afterwards do not get cart mode.
     ''' </summary>
     Public Sub ActivateWarenkorbModus()
-        Dim s_control As Artikel.Controls.SlideShowArtikel
+        Dim s_control As SlideShowArtikel
         For Each s_control In Me.Flow_SlideShow.Controls
             s_control.WarenkorbModusAktiv = True
         Next
@@ -54,7 +54,7 @@ Public Class Artikel_Suchen_SlideShow
 
     Public Sub addStartPageArticle(ByVal artikel As clsBaseArtikel, ByVal count As Integer)
         Try
-            Me.Flow_SlideShow.Controls.Add(New Artikel.Controls.StartPageArtikel(artikel, Me, objUtil))
+            Me.Flow_SlideShow.Controls.Add(New StartPageArtikel(artikel, Me, objUtil))
             Me.Update()
         Catch ex As Exception
 
@@ -65,7 +65,7 @@ Public Class Artikel_Suchen_SlideShow
     ''' Reads keyboard focus, not isSelected, and returns -1 when no tile holds focus.
     ''' </summary>
     Public Function getSelectedInterneNr() As Long
-        Dim s_control As Artikel.Controls.SlideShowArtikel
+        Dim s_control As SlideShowArtikel
         Dim return_value As New Long
         return_value = -1
         For Each s_control In Me.Flow_SlideShow.Controls
@@ -80,7 +80,7 @@ Public Class Artikel_Suchen_SlideShow
     ''' Returns an empty list when nothing is marked. The order follows the panel.
     ''' </summary>
     Public Function getListInterneNr() As List(Of Long)
-        Dim s_control As Artikel.Controls.SlideShowArtikel
+        Dim s_control As SlideShowArtikel
         Dim return_listvalue As New List(Of Long)
         For Each s_control In Me.Flow_SlideShow.Controls
             If s_control.zurWeiterverarbeitungMarkiert Then
@@ -91,8 +91,8 @@ Public Class Artikel_Suchen_SlideShow
         Return return_listvalue
     End Function
 
-    Public Function getActiveControl() As Artikel.Controls.SlideShowArtikel
-        Dim s_control As Artikel.Controls.SlideShowArtikel
+    Public Function getActiveControl() As SlideShowArtikel
+        Dim s_control As SlideShowArtikel
         For Each s_control In Me.Flow_SlideShow.Controls
             If s_control.ContainsFocus Then
                 Return s_control
@@ -106,7 +106,7 @@ Public Class Artikel_Suchen_SlideShow
     ''' unknown number changes nothing.
     ''' </summary>
     Public Overloads Sub setActiveControl(ByVal lfdNrIntern As Long)
-        Dim s_control As Artikel.Controls.SlideShowArtikel
+        Dim s_control As SlideShowArtikel
         For Each s_control In Me.Flow_SlideShow.Controls
             If s_control.artikel.LfdNrIntern = lfdNrIntern Then
                 s_control.setSelectedColor()
@@ -157,14 +157,14 @@ Public Class Artikel_Suchen_SlideShow
         Dim i As Integer
         For i = 0 To Me.Flow_SlideShow.Controls.Count - 1
             Try
-                If CType(Me.Flow_SlideShow.Controls(i), Artikel.Controls.SlideShowArtikel).isSelected Then
-                    CType(Me.Flow_SlideShow.Controls(i), Artikel.Controls.SlideShowArtikel).setUnselectedColor()
+                If CType(Me.Flow_SlideShow.Controls(i), SlideShowArtikel).isSelected Then
+                    CType(Me.Flow_SlideShow.Controls(i), SlideShowArtikel).setUnselectedColor()
                     If i + anzahl < 0 Then
-                        CType(Me.Flow_SlideShow.Controls(0), Artikel.Controls.SlideShowArtikel).setSelectedColor()
+                        CType(Me.Flow_SlideShow.Controls(0), SlideShowArtikel).setSelectedColor()
                     ElseIf i + anzahl > Me.Flow_SlideShow.Controls.Count - 1 Then
-                        CType(Me.Flow_SlideShow.Controls(Me.Flow_SlideShow.Controls.Count - 1), Artikel.Controls.SlideShowArtikel).setSelectedColor()
+                        CType(Me.Flow_SlideShow.Controls(Me.Flow_SlideShow.Controls.Count - 1), SlideShowArtikel).setSelectedColor()
                     Else
-                        CType(Me.Flow_SlideShow.Controls(i + anzahl), Artikel.Controls.SlideShowArtikel).setSelectedColor()
+                        CType(Me.Flow_SlideShow.Controls(i + anzahl), SlideShowArtikel).setSelectedColor()
                     End If
                     Return
                 End If
@@ -174,7 +174,7 @@ Public Class Artikel_Suchen_SlideShow
         Next
         Try
             If Me.Flow_SlideShow.Controls.Count > 0 Then
-                CType(Me.Flow_SlideShow.Controls(0), Artikel.Controls.SlideShowArtikel).setSelectedColor()
+                CType(Me.Flow_SlideShow.Controls(0), SlideShowArtikel).setSelectedColor()
             End If
         Catch ex As Exception
 

@@ -127,7 +127,7 @@ Partial Class Artikel_Suchen_Spalten
         Me.cntSuchErgebnis.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.cntSuchErgebnis.EvrovanSCPanel2MinSize = 25
         Me.cntSuchErgebnis.EvrovanSCSplitterRegistryKey = "ArtikelGrosseSuche_Splitter"
-        Me.cntSuchErgebnis.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.OptionsToRegistry
+        Me.cntSuchErgebnis.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.cntSuchErgebnis.EvrovanSplitterLineEnabled = True
         Me.cntSuchErgebnis.TabIndex = 60
         '
@@ -153,7 +153,7 @@ Partial Class Artikel_Suchen_Spalten
         Me.SpaltenContainer_Links.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.SpaltenContainer_Links.EvrovanSCPanel2MinSize = 25
         Me.SpaltenContainer_Links.EvrovanSCSplitterRegistryKey = "ArtikelGrosseSuche_SplitterLinks"
-        Me.SpaltenContainer_Links.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.OptionsToRegistry
+        Me.SpaltenContainer_Links.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.SpaltenContainer_Links.EvrovanSplitterLineEnabled = True
         Me.SpaltenContainer_Links.TabIndex = 0
         '
@@ -253,7 +253,7 @@ Partial Class Artikel_Suchen_Spalten
         Me.grdLieferanten.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn4)
         Me.grdLieferanten.EvrovanDGVEditColumns = Nothing
         Me.grdLieferanten.EvrovanDGVRegistryKey = "GALRIVIK_grdLieferantenSuche_Spalten"
-        Me.grdLieferanten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Auto
+        Me.grdLieferanten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdLieferanten.EvrovanDGVStyle = True
         Me.grdLieferanten.TabIndex = 26
         '
@@ -372,7 +372,7 @@ Partial Class Artikel_Suchen_Spalten
         Me.grdWarengruppen.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn7)
         Me.grdWarengruppen.EvrovanDGVEditColumns = Nothing
         Me.grdWarengruppen.EvrovanDGVRegistryKey = "GALRIVIK_grdWarengruppenSuche_Spalten"
-        Me.grdWarengruppen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Auto
+        Me.grdWarengruppen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdWarengruppen.EvrovanDGVStyle = True
         Me.grdWarengruppen.TabIndex = 24
         '
@@ -491,7 +491,7 @@ Partial Class Artikel_Suchen_Spalten
         Me.grdArtikel.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn2)
         Me.grdArtikel.EvrovanDGVEditColumns = Nothing
         Me.grdArtikel.EvrovanDGVRegistryKey = "GALRIVIK_grdArtikelSuche_Spalten"
-        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Auto
+        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdArtikel.EvrovanDGVStyle = True
         Me.grdArtikel.TabIndex = 57
         '
@@ -642,7 +642,7 @@ Partial Class Artikel_Suchen_Spalten
         Me.EvrovanFormAutoBackColorEnabled = False
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 5
-        Me.EvrovanFormModul = Quatero.Basis.Forms.EvrovanFormModul.UPS
+        Me.EvrovanFormModul = Quatero.Basis.FormsCore.EvrovanFormModul.Artikel
         Me.Text = "Spaltenansicht"
         Me.cntSuchErgebnis.Panel1.ResumeLayout(False)
         Me.cntSuchErgebnis.Panel2.ResumeLayout(False)

@@ -1,4 +1,4 @@
-Imports combit.ListLabel16
+Imports combit.ListLabel25
 Imports Quatero.Basis.Forms
 Imports Quatero.Controls
 Imports Quatero.Artikel
@@ -31,7 +31,7 @@ Public Class Artikel_Suchen_Spalten
     Private intLastSelectedRowIndexWarengruppe As Integer = 0
     Private intLastSelectedRowIndexArtikel As Integer = 0
 
-    Private WithEvents m_grdHändler As EvrovanHändlerGridView
+    Private WithEvents m_grdHändler As Quatero.Artikel.Suchen.EvrovanHändlerGridView
     Private grdLastClickedDataGrid As EvrovanDataGridView
     Private objStrings As clsString = New clsString
     Private objUtil As clsUtils = New clsUtils
@@ -43,7 +43,7 @@ Public Class Artikel_Suchen_Spalten
     ''' </summary>
     Private fireColumnOrderEvent As Boolean = False
 
-    Private m_Maskenmodus As Quatero.Artikel.Artikel_GlobalVar.MaskenModus
+    Private m_Maskenmodus As MaskenModus
 
 #End Region
 
@@ -67,7 +67,7 @@ Public Class Artikel_Suchen_Spalten
         End Set
     End Property
 
-    Public Property GridsInSuchfensterAktualisieren As Quatero.Artikel.ArtikelSuche.ArtikelSuchFenster_Evrovan.GridsInSuchFenster Implements IArtikel_Suchen_Unterform.GridsInSuchfensterAktualisieren
+    Public Property GridsInSuchfensterAktualisieren As GridsInSuchFenster Implements IArtikel_Suchen_Unterform.GridsInSuchfensterAktualisieren
 
     Public Property Suchbegriff As String Implements IArtikel_Suchen_Unterform.Suchbegriff
 
@@ -135,9 +135,9 @@ Public Class Artikel_Suchen_Spalten
         m_ArtikelSucheHaupt = ArtikelSucheHaupt
         m_BeimLaden = True
         m_MitLeeremFormStarten = MitLeeremFormStarten
-        objUtil.LoadEvrovanDatagridOptions(grdArtikel, EvrovanDataGridViewSaveOption.None)
-        objUtil.LoadEvrovanDatagridOptions(grdLieferanten, EvrovanDataGridViewSaveOption.None)
-        objUtil.LoadEvrovanDatagridOptions(grdWarengruppen, EvrovanDataGridViewSaveOption.None)
+        objUtil.LoadEvrovanDatagridOptions(grdArtikel, EvrovanDataGridViewSaveOption.SaveNone)
+        objUtil.LoadEvrovanDatagridOptions(grdLieferanten, EvrovanDataGridViewSaveOption.SaveNone)
+        objUtil.LoadEvrovanDatagridOptions(grdWarengruppen, EvrovanDataGridViewSaveOption.SaveNone)
         grdArtikel.MultiSelect = True
 
         objUtil.initFont(grdArtikel)
@@ -148,7 +148,7 @@ Public Class Artikel_Suchen_Spalten
 
     Private Sub grdArtikel_ColumnDisplayIndexChanged(sender As Object, e As DataGridViewColumnEventArgs) Handles grdArtikel.ColumnDisplayIndexChanged, grdLieferanten.ColumnDisplayIndexChanged, grdWarengruppen.ColumnDisplayIndexChanged
         If fireColumnOrderEvent Then
-            objUtil.saveEvrovanDatagridOptions(sender, EvrovanDataGridViewSaveOption.None)
+            objUtil.saveEvrovanDatagridOptions(sender, EvrovanDataGridViewSaveOption.SaveNone)
         End If
 
     End Sub
@@ -603,23 +603,23 @@ Public Class Artikel_Suchen_Spalten
 
                                     ' Change and delete are offered only for the user's own
                                     ' entries: same customer ID and customer group VERKAEUFER.
-                                    If curArtikel.BELLETRA_AngebotsGUID <> "" AndAlso curArtikel.BELLETRA_KundenNr = ObjectHandler.GlobaleVariablen.Online_KundenID AndAlso curArtikel.BELLETRA_KundenGruppe = BelleTra.WebService.WebService.KundenGruppe.VERKAEUFER Then
+                                    If curArtikel.BELLETRA_AngebotsGUID <> "" AndAlso curArtikel.BELLETRA_KundenNr = ObjectHandler.GlobaleVariablen.Online_KundenID AndAlso curArtikel.BELLETRA_KundenGruppe = BelleTra.WebService.WebService.KundenGruppe.Galrivik Then
                                         ' Angebot ändern
                                         popUpMenu.AddItem("Angebot ändern", AddressOf alterAngebot)
                                     End If
 
-                                    If curArtikel.BELLETRA_AngebotsGUID <> "" AndAlso curArtikel.BELLETRA_KundenNr = ObjectHandler.GlobaleVariablen.Online_KundenID AndAlso curArtikel.BELLETRA_KundenGruppe = BelleTra.WebService.WebService.KundenGruppe.VERKAEUFER Then
+                                    If curArtikel.BELLETRA_AngebotsGUID <> "" AndAlso curArtikel.BELLETRA_KundenNr = ObjectHandler.GlobaleVariablen.Online_KundenID AndAlso curArtikel.BELLETRA_KundenGruppe = BelleTra.WebService.WebService.KundenGruppe.Galrivik Then
                                         ' Angebot löschen
                                         popUpMenu.AddItem("Angebot löschen", AddressOf DeleteAngebot)
                                     End If
 
 
-                                    If curArtikel.BELLETRA_GesuchsGUID <> "" AndAlso curArtikel.BELLETRA_KundenNr = ObjectHandler.GlobaleVariablen.Online_KundenID AndAlso curArtikel.BELLETRA_KundenGruppe = BelleTra.WebService.WebService.KundenGruppe.VERKAEUFER Then
+                                    If curArtikel.BELLETRA_GesuchsGUID <> "" AndAlso curArtikel.BELLETRA_KundenNr = ObjectHandler.GlobaleVariablen.Online_KundenID AndAlso curArtikel.BELLETRA_KundenGruppe = BelleTra.WebService.WebService.KundenGruppe.Galrivik Then
                                         ' Gesuch ändern
                                         popUpMenu.AddItem("Gesuch ändern", AddressOf alterGesuch)
                                     End If
 
-                                    If curArtikel.BELLETRA_GesuchsGUID <> "" AndAlso curArtikel.BELLETRA_KundenNr = ObjectHandler.GlobaleVariablen.Online_KundenID AndAlso curArtikel.BELLETRA_KundenGruppe = BelleTra.WebService.WebService.KundenGruppe.VERKAEUFER Then
+                                    If curArtikel.BELLETRA_GesuchsGUID <> "" AndAlso curArtikel.BELLETRA_KundenNr = ObjectHandler.GlobaleVariablen.Online_KundenID AndAlso curArtikel.BELLETRA_KundenGruppe = BelleTra.WebService.WebService.KundenGruppe.Galrivik Then
                                         ' Gesuch Löschen
                                         popUpMenu.AddItem("Gesuch Löschen", AddressOf DeleteGesuch)
                                     End If
@@ -745,14 +745,14 @@ Public Class Artikel_Suchen_Spalten
         Dim objArt As clsBaseArtikel = ArtikelHandler.getArtikelViaInterneNummer(objUtil.getInterneNr, ArtikelHandler.fertigeArtikel, True)
 
         Dim clWSAPI As New clsBelletraWebserviceAPI(BelletraWebserviceSuchtyp.Angebote, "", False, False)
-        clWSAPI.buyAngebot(objArt, ObjectHandler.GlobaleVariablen.Online_KundenID, BelleTra.WebService.WebService.KundenGruppe.VERKAEUFER)
+        clWSAPI.buyAngebot(objArt, ObjectHandler.GlobaleVariablen.Online_KundenID, BelleTra.WebService.WebService.KundenGruppe.Galrivik)
     End Sub
 
     Private Sub WebserviceGesuchVerkaufen()
         Dim objArt As clsBaseArtikel = ArtikelHandler.getArtikelViaInterneNummer(objUtil.getInterneNr, ArtikelHandler.fertigeArtikel, True)
 
         Dim clWSAPI As New clsBelletraWebserviceAPI(BelletraWebserviceSuchtyp.Gesuche, "", False, False)
-        clWSAPI.sellGesuch(objArt, ObjectHandler.GlobaleVariablen.Online_KundenID, BelleTra.WebService.WebService.KundenGruppe.VERKAEUFER)
+        clWSAPI.sellGesuch(objArt, ObjectHandler.GlobaleVariablen.Online_KundenID, BelleTra.WebService.WebService.KundenGruppe.Galrivik)
     End Sub
 
     Private Sub UmbreitOrderEbook()

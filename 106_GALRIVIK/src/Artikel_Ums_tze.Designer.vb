@@ -68,7 +68,7 @@ Partial Class Artikel_Umsätze
         Me.grdUmsätze.EvrovanDGVColsNotInvisible = Nothing
         Me.grdUmsätze.EvrovanDGVEditColumns = Nothing
         Me.grdUmsätze.EvrovanDGVRegistryKey = "ADR_Details_Rg_PosDaten"
-        Me.grdUmsätze.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Nothing
+        Me.grdUmsätze.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdUmsätze.TabIndex = 34
         '
         'bNavPositionen

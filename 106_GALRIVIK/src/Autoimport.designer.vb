@@ -227,7 +227,7 @@ Partial Class AutoImport
     Me.grdArtikel.EvrovanDGVEditColumns = Nothing
     Me.grdArtikel.EvrovanDGVMoveNextFirstCellOnEnter = True
     Me.grdArtikel.EvrovanDGVRegistryKey = "EvrovanForm_grdArtikel"
-    Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.ColumnOrders
+    Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
     Me.grdArtikel.EvrovanDGVStyle = True
     Me.grdArtikel.TabIndex = 58
     '

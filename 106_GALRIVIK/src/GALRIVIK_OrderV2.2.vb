@@ -54,7 +54,7 @@ Partial Public Class GALRIVIK_OrderV2
     End Sub
     Private Sub LoadAllorders(Optional ByVal nurAO As Boolean = False, Optional ByVal MengeBrenzen As Boolean = False)
         Dim objXML As New clsXML
-        Call objViews.setAnsichtOrderForm(Me)
+        Call objViews.setAnsichtOrderForm(Me, Nothing)
         Call loadOrders()
         Call ObjectHandler.WaitHandler.close()
     End Sub

@@ -583,38 +583,38 @@ Partial Public Class GALRIVIK_OrderV2
                 objPMIPrint = New PopUpMenuItem("Drucken")
 
                 objPMIPrint.AddItem("Artikdeldetails drucken", AddressOf printArtikelDetails)
-                objPMIPrint.AddItem("Bestellliste drucken", AddressOf printBestellListe)
+                objPMIPrint.AddItem("Bestellliste drucken", AddressOf PrintBestelliste)
                 objPopUp.AddItemMenue(objPMIPrint)
 
                 objPMI = New PopUpMenuItem("Bearbeiten...")
                 ' Editing entries are offered only for AO orders; "Position löschen" is added for
                 ' every status.
                 If objOrder.Status = "AO" Then
-                    objPMI.AddItem("Position ändern", AddressOf positionAendernPopUp_Click)
+                    objPMI.AddItem("Position ändern", AddressOf positionAendern)
                     objPMI.AddItem("Positionen nach ISBN/EAN gruppieren", AddressOf groupPositions)
-                    objPMI.AddItem("Vormerkkennzeichen für jede Position setzen", AddressOf VormerkNeu_Click)
+                    objPMI.AddItem("Vormerkkennzeichen für jede Position setzen", AddressOf setVormerkkennzeichenAll)
                     If (objOrder.Barsortiment = BestellenBeiBarsortiment.Könemann Or objOrder.Barsortiment = BestellenBeiBarsortiment.Könemann_Verlag) Then
                         If ObjectHandler.Grunddaten.KOEZugang.propVerkehrsnummerLager <> "" Then
-                            objPMI.AddItem("Lagerbestellkennzeichen für jede Position setzen", AddressOf VormerkLager_Click)
+                            objPMI.AddItem("Lagerbestellkennzeichen für jede Position setzen", AddressOf setLagerKennzeichenAll)
                         End If
                     End If
                 End If
-                objPMI.AddItem("Position löschen", AddressOf DeletePosition)
+                objPMI.AddItem("Position löschen", AddressOf DeleteCurrentPosition)
                 objPMI.AddItemSeperator()
-                If ObjectHandler.Grunddaten.KOEZugang.FTPSendenAktiv Then objPMI.AddItem("Kopieren/Verschieben zu Könemann", AddressOf AdministriereUmbestellungKOE_Click)
-                If ObjectHandler.Grunddaten.KNVZugang.FTPSendenAktiv Then objPMI.AddItem("Kopieren/Verschieben zu KNV", AddressOf AdministriereUmbestellungKNV_Click)
-                If ObjectHandler.Grunddaten.UmbreitZugang.FTPSendenAktiv Then objPMI.AddItem("Kopieren/Verschieben zu Umbreit", AddressOf AdministriereUmbestellungUMB_Click)
-                If ObjectHandler.Grunddaten.BratavanZugang.FTPSendenAktiv Then objPMI.AddItem("Kopieren/Verschieben zu Bratavan", AddressOf AdministriereUmbestellungLIB_Click)
+                If ObjectHandler.Grunddaten.KOEZugang.FTPSendenAktiv Then objPMI.AddItem("Kopieren/Verschieben zu Könemann", AddressOf UmbestellenKOE)
+                If ObjectHandler.Grunddaten.KNVZugang.FTPSendenAktiv Then objPMI.AddItem("Kopieren/Verschieben zu KNV", AddressOf UmbestellenKNV)
+                If ObjectHandler.Grunddaten.UmbreitZugang.FTPSendenAktiv Then objPMI.AddItem("Kopieren/Verschieben zu Umbreit", AddressOf UmbestellenUmbreit)
+                If ObjectHandler.Grunddaten.BratavanZugang.FTPSendenAktiv Then objPMI.AddItem("Kopieren/Verschieben zu Bratavan", AddressOf UmbestellenBratavan)
                 objPopUp.AddItemMenue(objPMI)
 
                 objPMISub = New PopUpMenuItem("Bestandsabfrage")
                 objPositionVergleich = getCurPosition()
                 If Not objPositionVergleich Is Nothing = True Then
                     ' A single stock query needs both ISBN and EAN to be filled.
-                    If nz(objPositionVergleich.ISBN, "") <> "" And nz(objPositionVergleich.EAN, "") <> "" Then objPMISub.AddItem("Bestandsabfrage starten", AddressOf cmdVerfuegbarkeit_Click)
+                    If nz(objPositionVergleich.ISBN, "") <> "" And nz(objPositionVergleich.EAN, "") <> "" Then objPMISub.AddItem("Bestandsabfrage starten", AddressOf checkBestaende)
                 End If
                 ' Buchfreund orders get neither the bulk stock query nor the supplier change menu.
-                If objOrder.Barsortiment <> BestellenBeiBarsortiment.Buchfreund Then objPMISub.AddItem("Bestandsabfrage aller Artikel starten", AddressOf cmdVerfuegbarkeitAlle_click)
+                If objOrder.Barsortiment <> BestellenBeiBarsortiment.Buchfreund Then objPMISub.AddItem("Bestandsabfrage aller Artikel starten", AddressOf checkBestaendeAllPositions)
                 objPopUp.AddItemMenue(objPMISub)
                 If objOrder.Barsortiment <> BestellenBeiBarsortiment.Buchfreund Then
                     If ObjectHandler.Grunddaten.KOEZugang.FTPSendenAktiv Or
@@ -623,19 +623,19 @@ Partial Public Class GALRIVIK_OrderV2
                         ObjectHandler.Grunddaten.BratavanZugang.FTPSendenAktiv Then
                         Dim objPMI2 As New PopUpMenuItem("Lieferantenwechsel")
                         If ObjectHandler.Grunddaten.KOEZugang.FTPSendenAktiv Then
-                            objPMI2.AddItem("Lieferantenwechsel zu Könemann", AddressOf LieferantwechselKoemann)
-                            objPMI2.AddItem("Lieferantenwechsel zu Könemann (Verlagsbestellung)", AddressOf LieferantwechselKoemannVerlag)
+                            objPMI2.AddItem("Lieferantenwechsel zu Könemann", AddressOf LieferantenWechelKOEPosition)
+                            objPMI2.AddItem("Lieferantenwechsel zu Könemann (Verlagsbestellung)", AddressOf LieferantenWechelKOE_Verlag_Position)
 
                         End If
-                        If ObjectHandler.Grunddaten.KNVZugang.FTPSendenAktiv Then objPMI2.AddItem("Lieferantenwechsel zu KNV", AddressOf LieferantwechselKNV)
-                        If ObjectHandler.Grunddaten.UmbreitZugang.FTPSendenAktiv Then objPMI2.AddItem("Lieferantenwechsel zu Umbreit", AddressOf LieferantwechselUmbreit)
+                        If ObjectHandler.Grunddaten.KNVZugang.FTPSendenAktiv Then objPMI2.AddItem("Lieferantenwechsel zu KNV", AddressOf LieferantenWechelKNVPosition)
+                        If ObjectHandler.Grunddaten.UmbreitZugang.FTPSendenAktiv Then objPMI2.AddItem("Lieferantenwechsel zu Umbreit", AddressOf LieferantenWechelUmbreitPosition)
                         If ObjectHandler.Grunddaten.BratavanZugang.FTPSendenAktiv Then
-                            objPMI2.AddItem("Lieferantenwechsel zu Bratavan", AddressOf LieferantwechselBratavan)
-                            objPMI2.AddItem("Lieferantenwechsel zu Bratavan (Verlagsbestellung)", AddressOf LieferantwechselBratavanVerlag)
+                            objPMI2.AddItem("Lieferantenwechsel zu Bratavan", AddressOf LieferantenWechelBratavanPosition)
+                            objPMI2.AddItem("Lieferantenwechsel zu Bratavan (Verlagsbestellung)", AddressOf LieferantenWechelBratavan_Verlag_Position)
 
                         End If
 
-                        If ObjectHandler.Grunddaten.IBUZugang.FTPSendenAktiv Then objPMI2.AddItem("Lieferantenwechsel zu IBU", AddressOf LieferantwechselIBU)
+                        If ObjectHandler.Grunddaten.IBUZugang.FTPSendenAktiv Then objPMI2.AddItem("Lieferantenwechsel zu IBU", AddressOf LieferantenWechelIBUPosition)
                         objPopUp.AddItemMenue(objPMI2)
                     End If
                 End If

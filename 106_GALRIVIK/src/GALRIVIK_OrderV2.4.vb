@@ -10,12 +10,12 @@ Partial Public Class GALRIVIK_OrderV2
         Dim blnVormerken As Boolean
         Dim AktOrder As clsBaseOrder = getCurrentOrderFromFile()
         Dim meldung As Quatero.Basis.Forms.EvrovanMsgBoxResult = objutil.showMessageYesNo("Soll das Vormerkkennzeichen für alle Positionen gesetzt oder entfernt werden?", "Vormerkung bearbeiten", "Vormerkkennzeichen einfügen", "Vormerkkennzeichen entfernen", MessageBoxStyle.Standard)
-        If meldung = Quatero.Basis.Forms.EvrovanMsgBoxResult.Cancel Then
+        If meldung = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanCancel Then
             Exit Sub
 
-        ElseIf meldung = Quatero.Basis.Forms.EvrovanMsgBoxResult.Yes Then
+        ElseIf meldung = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
             blnVormerken = True
-        ElseIf meldung = Quatero.Basis.Forms.EvrovanMsgBoxResult.No Then
+        ElseIf meldung = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanNo Then
             blnVormerken = False
         End If
         If AktOrder IsNot Nothing Then
@@ -35,12 +35,12 @@ Partial Public Class GALRIVIK_OrderV2
         Dim blnLager As Boolean
         Dim AktOrder As clsBaseOrder = getCurrentOrderFromFile()
         Dim meldung As Quatero.Basis.Forms.EvrovanMsgBoxResult = objutil.showMessageYesNo("Soll das Lagerbestellkennzeichen für alle Positionen gesetzt oder entfernt werden?", "Lagerbestellungen bearbeiten", "Lagerkennzeichen einfügen", "Lagerkennzeichen entfernen", MessageBoxStyle.Standard)
-        If meldung = Quatero.Basis.Forms.EvrovanMsgBoxResult.Cancel Then
+        If meldung = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanCancel Then
             Exit Sub
 
-        ElseIf meldung = Quatero.Basis.Forms.EvrovanMsgBoxResult.Yes Then
+        ElseIf meldung = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
             blnLager = True
-        ElseIf meldung = Quatero.Basis.Forms.EvrovanMsgBoxResult.No Then
+        ElseIf meldung = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanNo Then
             blnLager = False
         End If
         If AktOrder IsNot Nothing Then
@@ -677,7 +677,7 @@ Partial Public Class GALRIVIK_OrderV2
 
                 ' The ELS item is only offered while a debugger is attached.
                 If Debugger.IsAttached Then
-                    PopUpMenu.AddItem("ELS erstellen", AddressOf createELS)
+                    PopUpMenu.AddItem("ELS erstellen", AddressOf elserstellen)
                 End If
 
                 'First Submenue Druckfunktionen
@@ -693,7 +693,7 @@ Partial Public Class GALRIVIK_OrderV2
                     ' An order without positions, or an exception while reading it, leaves out the
                     ' print item.
                     If getCurrentOrderFromDB().Positionen.Count > 0 Then
-                        newPopUpMenuItemPrint.AddItem("Bestellliste drucken", AddressOf printBestellliste)
+                        newPopUpMenuItemPrint.AddItem("Bestellliste drucken", AddressOf PrintBestelliste)
                     End If
                 Catch ex As Exception
 
@@ -761,7 +761,7 @@ Partial Public Class GALRIVIK_OrderV2
 
                 newPopupMenuItemDB.AddItemMenue(newPopUpMenuStatusAendern)
 
-                newPopupMenuItemDB.AddItem("In neuen offenen Vorgang kopieren", AddressOf copyOrder)
+                newPopupMenuItemDB.AddItem("In neuen offenen Vorgang kopieren", AddressOf copyVorgang)
 
 
                 ' Receipt numbers can only be changed for orders in LL, LT or XX.

@@ -154,12 +154,12 @@ Partial Public Class GALRIVIK_OrderV2
 
         ergebnis = objutil.showMessageYesNo("Sollen auch bereits archivierte Vorgänge in die Vorschau mit einbezogen werden?", "Vormerker Drucken", "Mit archivierten Vorgänge", "Ohne archivierte Vorgänge", MessageBoxStyle.Standard)
         Select Case ergebnis
-            Case EvrovanMsgBoxResult.Cancel
+            Case EvrovanMsgBoxResult.EvrovanCancel
                 objutil.showMessageOK("Druckvorgang vom Benutzer abgebrochen", "Drucken abgebrochen")
                 Exit Sub
-            Case EvrovanMsgBoxResult.No
+            Case EvrovanMsgBoxResult.EvrovanNo
                 initListOrder(False, False, False)
-            Case EvrovanMsgBoxResult.Yes
+            Case EvrovanMsgBoxResult.EvrovanYes
                 initListOrder(True, False, False)
         End Select
 
@@ -177,16 +177,16 @@ Partial Public Class GALRIVIK_OrderV2
             Case Listendruck.Verlagsbestellungen
                 ' The list title ends with today's date in the current culture's short format.
                 Listentext = "Liste der Verlagsbestellungen - " & Now.ToShortDateString
-                listarray = getDefinedList(printOption, ergebnis = EvrovanMsgBoxResult.Yes, VonDatum, BisDatum)
+                listarray = getDefinedList(printOption, ergebnis = EvrovanMsgBoxResult.EvrovanYes, VonDatum, BisDatum)
             Case Listendruck.Vormerker
                 Listentext = "Liste der Vormerkungen - " & Now.ToShortDateString
-                listarray = getDefinedList(printOption, ergebnis = EvrovanMsgBoxResult.Yes, VonDatum, BisDatum)
+                listarray = getDefinedList(printOption, ergebnis = EvrovanMsgBoxResult.EvrovanYes, VonDatum, BisDatum)
             Case Listendruck.Lagerbestellungen
                 Listentext = "Liste der Lagerbestellungen - " & Now.ToShortDateString
-                listarray = getDefinedList(printOption, ergebnis = EvrovanMsgBoxResult.Yes, VonDatum, BisDatum)
+                listarray = getDefinedList(printOption, ergebnis = EvrovanMsgBoxResult.EvrovanYes, VonDatum, BisDatum)
             Case Listendruck.KundenreservierungenViaName
                 Listentext = "Liste der Kundenbestellungen - " & Now.ToShortDateString
-                listarray = getDefinedList(printOption, ergebnis = EvrovanMsgBoxResult.Yes, VonDatum, BisDatum)
+                listarray = getDefinedList(printOption, ergebnis = EvrovanMsgBoxResult.EvrovanYes, VonDatum, BisDatum)
 
 
         End Select

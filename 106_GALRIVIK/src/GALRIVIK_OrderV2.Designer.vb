@@ -126,7 +126,7 @@ Partial Class GALRIVIK_OrderV2
         Me.grdOrders.EvrovanDGVColsNotInvisible = Nothing
         Me.grdOrders.EvrovanDGVEditColumns = Nothing
         Me.grdOrders.EvrovanDGVRegistryKey = "grdOrders_GALRIVIK"
-        Me.grdOrders.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.All
+        Me.grdOrders.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdOrders.TabIndex = 0
         '
         'Vorgang
@@ -507,7 +507,7 @@ Partial Class GALRIVIK_OrderV2
         Me.grdPositionen.EvrovanDGVColsNotInvisible = Nothing
         Me.grdPositionen.EvrovanDGVEditColumns = Nothing
         Me.grdPositionen.EvrovanDGVRegistryKey = "grdOrdersPositions_GALRIVIK"
-        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.All
+        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdPositionen.TabIndex = 0
         '
         'LfdNrIntern

@@ -1,5 +1,5 @@
 Imports GALRIVIK.clsUtils
-Imports combit.ListLabel16
+Imports combit.ListLabel25
 Imports Quatero.Basis
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _

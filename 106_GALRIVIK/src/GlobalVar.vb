@@ -229,6 +229,12 @@ Public Class GlobalVar
             End Try
         End Function
 
+        ''' <summary>The registration reports whether the program runs in Elledex mode; no setting of
+        ''' this program switches that mode on.</summary>
+        Public Function isElledexModus() As Boolean
+            Return False
+        End Function
+
         Public Function lastUpdate() As String
             If objReg.getLastUpdate(Date.Now.ToShortDateString) = "" Then
                 objReg.setLastUpdate(Date.Now.ToShortDateString)

@@ -36,7 +36,22 @@ Interface IArtikel_Suchen_Unterform
     Property OkBeiClick As Boolean
     Property Verkauft_Filter As Boolean
     Property Bestand_Filter As Boolean
-    Property GridsInSuchfensterAktualisieren As Quatero.Artikel.ArtikelSuche.ArtikelSuchFenster_Evrovan.GridsInSuchFenster
+    Property GridsInSuchfensterAktualisieren As GridsInSuchFenster
     Sub StartSuche()
     Sub SuchenStop()
 End Interface
+
+''' <summary>
+''' The grids of the search window that a sub form refreshes (bit flags). The same enum as
+''' ArtikelSuchFenster_Evrovan.GridsInSuchFenster of the Quatero article search, which this
+''' program's own search window does not build on.
+''' </summary>
+Public Enum GridsInSuchFenster
+    Artikel = 1
+    Warengruppen = 2
+    Händler = 4
+    SuchFensterSpalten = Artikel Or Warengruppen Or Händler
+    SuchFensterListe = Artikel
+    SuchFensterEinzel = Artikel
+    SuchFensterHändler = Artikel Or Händler
+End Enum

@@ -112,6 +112,12 @@ Public Class ISBNStapel
 
     End Sub
 
+    ''' <summary>The article found as a one-element array; Nothing when none was found.</summary>
+    Private Shared Function alsFeld(ByVal artikel As clsBaseArtikel) As clsBaseArtikel()
+        If artikel Is Nothing Then Return Nothing
+        Return {artikel}
+    End Function
+
     Private Sub download(ISBN As String, DB As String)
 
         Dim art As clsBaseArtikel()
@@ -126,7 +132,7 @@ Public Class ISBNStapel
             Select Case UCase(DB)
                 Case UCase(SuchArt.DB_KOE)
                     Dim bratavan As New clsBratavanApi(True)
-                    art = bratavan.getArtikelViaISBNEAN(ISBN, ISBN)
+                    art = alsFeld(bratavan.getArtikelViaISBN(New clsBaseArtikel(ISBN, ISBN)))
                     If Not art Is Nothing Then
                         If art(0).Verlagsbestellung = True Then
                             art(0).BestellenBei = BestellenBeiBarsortiment.Könemann_Verlag
@@ -140,7 +146,7 @@ Public Class ISBNStapel
 
                 Case UCase(SuchArt.DB_Bratavan)
                     Dim bratavan As New clsBratavanApi(False)
-                    art = bratavan.getArtikelViaISBNEAN(ISBN, ISBN)
+                    art = alsFeld(bratavan.getArtikelViaISBN(New clsBaseArtikel(ISBN, ISBN)))
                     If Not art Is Nothing Then
                         If art(0).Verlagsbestellung = True Then
                             art(0).BestellenBei = BestellenBeiBarsortiment.Bratavan_Verlag
@@ -154,7 +160,7 @@ Public Class ISBNStapel
 
                 Case UCase(SuchArt.DB_KNV)
                     Dim KNV As New clsKNVAPI
-                    art = KNV.getArtikelViaISBNEAN(ISBN, ISBN)
+                    art = alsFeld(KNV.getArtikelViaISBN(New clsBaseArtikel(ISBN, ISBN)))
                     If Not art Is Nothing Then
                         art(0).BestellenBei = BestellenBeiBarsortiment.KNV
                     End If
@@ -163,7 +169,7 @@ Public Class ISBNStapel
 
                 Case UCase(SuchArt.DB_UMBREIT)
                     Dim umbreit As New clsUmbreitAPI
-                    art = umbreit.getArtikelViaISBNEAN(ISBN, ISBN)
+                    art = alsFeld(umbreit.getArtikelViaISBN(New clsBaseArtikel(ISBN, ISBN)))
                     If Not art Is Nothing Then
                         art(0).BestellenBei = BestellenBeiBarsortiment.Umbreit
                     End If
@@ -172,13 +178,13 @@ Public Class ISBNStapel
 
                 Case UCase(SuchArt.DB_VLB)
                     Dim vlb As New clsVLBAPI
-                    art = vlb.getArtikelViaISBNEAN(ISBN, ISBN)
+                    art = alsFeld(vlb.getArtikelViaISBN(New clsBaseArtikel(ISBN, ISBN)))
                     zugang = RegisterDB.VLB
                     vlb = Nothing
 
                 Case UCase(SuchArt.DB_Amazon)
                     Dim amazon As New clsAmazonAPI(ObjectHandler.Grunddaten.AmazonZugang.Region)
-                    art = amazon.getArtikelViaISBNEAN(ISBN, ISBN)
+                    art = alsFeld(amazon.getArtikelViaISBN(New clsBaseArtikel(ISBN, ISBN)))
                     amazon = Nothing
 
                 ' Accepts only numbers that clsEAN takes as EAN or ISBN, and builds a placeholder
@@ -748,10 +754,10 @@ Public Class ISBNStapel
     Private Sub cmd_TextDatei_Click(sender As Object, e As EventArgs) Handles cmd_TextDatei.Click
 
         Select Case objUtil.showMessageYesNo("Textimport (nur ISBN) oder CSV-Import (ISBN, Menge, ...) ?", "Welcher Importtyp", "Textimport starten", "CSV-Import starten", MessageBoxStyle.Standard)
-            Case Quatero.Basis.Forms.EvrovanMsgBoxResult.Yes
+            Case Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes
                 importTXT()
 
-            Case Quatero.Basis.Forms.EvrovanMsgBoxResult.No
+            Case Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanNo
                 importCSV()
 
         End Select
@@ -1087,7 +1093,7 @@ Public Class ISBNStapel
         ' Only a linked customer (hidden ID set) can be unlinked, and only after confirmation,
         ' since the sale is then no longer assigned to the customer.
         If txt_KundenID.Text <> "" Then
-            If objUtil.showMessageYesNo("Achtung, wenn Sie die Adressverknüfung entfernen, wird der Umsatz nicht dem Kunden zugewiesen.", "Kundenverknüpfung entfernen", "Kundenverknüpfung entfernen", "Kundenverknüpfung beibehalten", MessageBoxStyle.Standard) = Quatero.Basis.Forms.EvrovanMsgBoxResult.Yes Then
+            If objUtil.showMessageYesNo("Achtung, wenn Sie die Adressverknüfung entfernen, wird der Umsatz nicht dem Kunden zugewiesen.", "Kundenverknüpfung entfernen", "Kundenverknüpfung entfernen", "Kundenverknüpfung beibehalten", MessageBoxStyle.Standard) = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
 
                 txt_KundenID.Text = ""
                 txt_Kunde.Text = ""

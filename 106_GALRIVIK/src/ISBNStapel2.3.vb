@@ -4,8 +4,6 @@ Imports GALRIVIK.ObjectHandler
 Partial Public Class ISBNStapel2
     Inherits GALRIVIK.LightForm
 
-    Private Delegate Function DEL_ArtikelEintragen(ByVal Menge As Integer, ByVal ISBN As String, ByVal Autoren As String, ByVal Titel As String, ByVal Preise As clsArtikelPreisCollection, ByVal Bestellzeichen As String, ByVal StatusText As String, ByVal Meldenummer As String, ByVal Vormerken As Boolean, ByVal Lagerbest As Boolean, ByVal VerlBest As Boolean, ByRef img As Image) As Integer
-
 
 
     Private Sub ArtikelEintragen()

@@ -144,7 +144,7 @@ Partial Public Class ISBNStapel2
                 ' Not-found rows get no context menu.
                 If grdArtikel.Rows(e.RowIndex).Cells.Item("Status").Value.ToString.Contains("nicht gefunden") Then Exit Try
                 Dim pop As New PopUp(Me)
-                pop.AddItem("Bestandsabfrage starten", AddressOf ns)
+                pop.AddItem("Bestandsabfrage starten", AddressOf checkBestaende)
 
                 pop.Show()
             Catch ex As Exception

@@ -172,7 +172,7 @@ Partial Public Class ISBNStapel2
     Private Sub cmd_InWWS_Click(sender As Object, e As EventArgs) Handles cmd_InWWS.Click
         ' Nothing is exported unless checkAllesVerarbeitet returns True.
         If checkAllesVerarbeitet() Then
-            Dim export As New Quatero.Bestellsystem.clsExport
+            Dim export As New clsExport
             export.ExportListArtikel(getListBaseArtikel())
             objUtil.showPushInfo("Alle Artikel wurden in die Warenwirtschaft übertragen.", 5)
         End If

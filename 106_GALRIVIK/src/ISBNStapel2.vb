@@ -5,7 +5,7 @@ Imports Quatero.basis
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public Class ISBNStapel2
-    Inherits Quatero.Basis.Forms.LightForm
+    Inherits LightForm
 
     'Wird vom Windows Form-Designer benötigt.
     Private components As System.ComponentModel.IContainer

@@ -153,7 +153,7 @@ Partial Class Kasse
         Me.grdKunden.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn26)
         Me.grdKunden.EvrovanDGVEditColumns = Nothing
         Me.grdKunden.EvrovanDGVRegistryKey = "EvrovanForm_grdWarenkorb"
-        Me.grdKunden.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.OrderColumnsSortColumns
+        Me.grdKunden.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.grdKunden.EvrovanDGVStyle = True
         Me.grdKunden.TabIndex = 60
         '

@@ -471,18 +471,18 @@ Partial Public Class KundeSuchen
                 ' Closing the dialog with neither answer loads nothing. 99999 serves as the
                 ' unlimited case here.
                 Select Case abfrage
-                    Case Quatero.Basis.Forms.EvrovanMsgBoxResult.Yes
+                    Case Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes
                         insertResultsToDataGrid(objCon.getTopKunden(100), grdKunden, False, True)
-                    Case Quatero.Basis.Forms.EvrovanMsgBoxResult.No
+                    Case Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanNo
                         insertResultsToDataGrid(objCon.getTopKunden(99999), grdKunden, False, True)
                 End Select
             Case "Top Artikel"
                 Dim abfrage As Quatero.Basis.Forms.EvrovanMsgBoxResult
                 abfrage = objutil.showMessageYesNo("Soll die Ausgabe auf 100 Artikel limitiert werden?", "Limitierung angeben", "Maximal 100 Artikel anzeigen", "Keine Limitierung (1000)", MessageBoxStyle.Standard)
                 Select Case abfrage
-                    Case Quatero.Basis.Forms.EvrovanMsgBoxResult.Yes
+                    Case Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes
                         insertResultsToDataGrid(objCon.getTopArtikel(100), grd_Statistik, False, False)
-                    Case Quatero.Basis.Forms.EvrovanMsgBoxResult.No
+                    Case Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanNo
                         ' The unlimited choice for articles is capped at 1000, as the button text
                         ' says.
                         insertResultsToDataGrid(objCon.getTopArtikel(1000), grd_Statistik, False, False)

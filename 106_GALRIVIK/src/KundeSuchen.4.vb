@@ -36,7 +36,7 @@ Partial Public Class KundeSuchen
             End If
         End If
 
-        If (objutil.showMessageYesNo("Achtung: Beim Zusammenführen werden nur nicht vorhandene Daten des Quellkunden mit denen des alten Kunden überschrieben. Fortsetzen?", "Kundendaten zusammenführen", "Kunden zusammenführen", "Abbrechen", MessageBoxStyle.PictureExclamation) = MessageBoxResult.Yes) Then
+        If (objutil.showMessageYesNo("Achtung: Beim Zusammenführen werden nur nicht vorhandene Daten des Quellkunden mit denen des alten Kunden überschrieben. Fortsetzen?", "Kundendaten zusammenführen", "Kunden zusammenführen", "Abbrechen", MessageBoxStyle.PictureExclamation) = MsgBoxResult.Yes) Then
             'Kunde zusammenführen
             If (objQuellKund IsNot Nothing And objKund IsNot Nothing AndAlso objQuellKund.Kundennummer <> objKund.Kundennummer) Then
                 'Datensätze zusammenführen

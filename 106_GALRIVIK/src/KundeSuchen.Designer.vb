@@ -253,7 +253,7 @@ Partial Class KundeSuchen
         Me.grdKunden.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn10)
         Me.grdKunden.EvrovanDGVEditColumns = Nothing
         Me.grdKunden.EvrovanDGVRegistryKey = "EvrovanForm_grdKunden"
-        Me.grdKunden.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.[Default]
+        Me.grdKunden.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdKunden.EvrovanDGVStyle = True
         Me.grdKunden.TabIndex = 59
         '
@@ -1176,7 +1176,7 @@ Partial Class KundeSuchen
         Me.grd_Statistik.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn12)
         Me.grd_Statistik.EvrovanDGVEditColumns = Nothing
         Me.grd_Statistik.EvrovanDGVRegistryKey = "EvrovanForm_grdKundenStatistik"
-        Me.grd_Statistik.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.[Default]
+        Me.grd_Statistik.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grd_Statistik.EvrovanDGVStyle = True
         Me.grd_Statistik.TabIndex = 134
         Me.grd_Statistik.Visible = False

@@ -52,7 +52,7 @@ Public Class Register
     Public Delegate Sub Delegate_RegisterResponseVLB(ByVal result As Object)
 
     Public AddRegisterVLB As New Delegate_RegisterResponseVLB(AddressOf gotResponseVLB)
-    Public Delegate Sub Delegate_RegisterResponseBratavan(result As GALRIVIK.BratavanWSDL.XkatIndex)
+    Public Delegate Sub Delegate_RegisterResponseBratavan(result As LiBraSBiblio.Bratavan.XkatIndex)
     Public AddRegisterBratavan As New Delegate_RegisterResponseBratavan(AddressOf gotResponseBratavan)
 
 
@@ -236,7 +236,7 @@ Public Class Register
 
     End Sub
 
-    Private Sub gotResponseBratavan(ByVal resp As GALRIVIK.BratavanWSDL.XkatIndex)
+    Private Sub gotResponseBratavan(ByVal resp As LiBraSBiblio.Bratavan.XkatIndex)
         If Not resp Is Nothing Then
             If resp.Data.Count > 0 Then
                 Dim sWert As String

@@ -78,8 +78,8 @@ Public Class SlideShowArtikel
             If Not artikel.MengeAufLager = "-/-/-" Then
                 If artikel.DatenbankHerkunft = SuchArt.DB_BELLETRA_GESUCHE Then
                     Try
-                        If IsNumeric(Left(artikel.MengeAufLager, 1)) Then
-                            If CInt(Left(artikel.MengeAufLager, 1)) > 0 Then
+                        If IsNumeric(Strings.Left(artikel.MengeAufLager, 1)) Then
+                            If CInt(Strings.Left(artikel.MengeAufLager, 1)) > 0 Then
                                 setColor(Color.Black, Color.FromArgb(Grunddaten.Allgemein.Color_GesucheAmLager), False)
                             End If
                         End If
@@ -617,13 +617,13 @@ Public Class SlideShowArtikel
     Private Sub WebserviceAngebotKaufen()
 
         Dim API As New clsBelletraWebserviceAPI(BelletraWebserviceSuchtyp.Angebote, "", False, False)
-        API.buyAngebot(artikel, ObjectHandler.GlobaleVariablen.Online_KundenID, BelleTra.WebService.WebService.KundenGruppe.onlineKunde)
+        API.buyAngebot(artikel, ObjectHandler.GlobaleVariablen.Online_KundenID, BelleTra.WebService.WebService.KundenGruppe.Galrivik)
 
     End Sub
     Private Sub WebserviceGesuchVerkaufen()
 
         Dim API As New clsBelletraWebserviceAPI(BelletraWebserviceSuchtyp.Gesuche, "", False, False)
-        API.sellGesuch(artikel, ObjectHandler.GlobaleVariablen.Online_KundenID, BelleTra.WebService.WebService.KundenGruppe.onlineKunde)
+        API.sellGesuch(artikel, ObjectHandler.GlobaleVariablen.Online_KundenID, BelleTra.WebService.WebService.KundenGruppe.Galrivik)
 
     End Sub
 

@@ -291,7 +291,7 @@ Public Class StartPageArtikel
 
         ' The context menu opens only on right click and never in Kunde mode. Left click does
         ' nothing beyond the selection done above.
-        If e.Button = Windows.Forms.MouseButtons.Right And Grunddaten.GlobaleVariablen.BenutzerModus <> Benutzergruppenmodus.Kunde Then
+        If e.Button = Windows.Forms.MouseButtons.Right And GlobaleVariablen.BenutzerModus <> Benutzergruppenmodus.Kunde Then
             Dim popup As New PopUp(Me)
 
             ' A click on one of the labels copies that label's text into InternetSuchbegriff. A
@@ -487,12 +487,12 @@ Public Class StartPageArtikel
 
     Private Sub WebserviceAngebotKaufen()
         Dim WS As New clsBelletraWebserviceAPI(BelletraWebserviceSuchtyp.Angebote, "", False, False)
-        WS.buyAngebot(artikel, GlobaleVariablen.Online_KundenID, BelleTra.WebService.WebService.KundenGruppe.Endkunde)
+        WS.buyAngebot(artikel, GlobaleVariablen.Online_KundenID, BelleTra.WebService.WebService.KundenGruppe.Galrivik)
     End Sub
 
     Private Sub WebserviceGesuchVerkaufen()
         Dim WS As New clsBelletraWebserviceAPI(BelletraWebserviceSuchtyp.Gesuche, "", False, False)
-        WS.sellGesuch(artikel, GlobaleVariablen.Online_KundenID, BelleTra.WebService.WebService.KundenGruppe.Endkunde)
+        WS.sellGesuch(artikel, GlobaleVariablen.Online_KundenID, BelleTra.WebService.WebService.KundenGruppe.Galrivik)
     End Sub
 
     Private Sub UmbreitOrderEbook()

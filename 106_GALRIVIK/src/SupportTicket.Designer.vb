@@ -107,7 +107,7 @@ Partial Class SupportTicket
         Me.txtBeschreibung.EvrovanDataBoundProzentBox = False
         Me.txtBeschreibung.EvrovanFormatEnabled = False
         Me.txtBeschreibung.EvrovanFormatString = "#,##0.00"
-        Me.txtBeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal2Stellen
+        Me.txtBeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBeschreibung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBeschreibung.EvrovanOnFocusTextSelected = False
         Me.txtBeschreibung.EvrovanProzentAusgabeAktivieren = False
@@ -129,7 +129,7 @@ Partial Class SupportTicket
         Me.txtRufnummer.EvrovanDataBoundProzentBox = False
         Me.txtRufnummer.EvrovanFormatEnabled = False
         Me.txtRufnummer.EvrovanFormatString = "#,##0.00"
-        Me.txtRufnummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal2Stellen
+        Me.txtRufnummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRufnummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRufnummer.EvrovanOnFocusTextSelected = False
         Me.txtRufnummer.EvrovanProzentAusgabeAktivieren = False
@@ -160,7 +160,7 @@ Partial Class SupportTicket
         Me.txtFirma.EvrovanDataBoundProzentBox = False
         Me.txtFirma.EvrovanFormatEnabled = False
         Me.txtFirma.EvrovanFormatString = "#,##0.00"
-        Me.txtFirma.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal2Stellen
+        Me.txtFirma.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFirma.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFirma.EvrovanOnFocusTextSelected = False
         Me.txtFirma.EvrovanProzentAusgabeAktivieren = False

@@ -97,7 +97,7 @@ Public Class SupportTicket
     End Function
 #End Region
 
-    Private Sub showMessage(ByVal Str As String, Optional ByVal style As Quatero.Basis.Forms.EvrovanMsgBoxStyle = Quatero.Basis.Forms.EvrovanMsgBoxStyle.DefaultGreenOKButton)
+    Private Sub showMessage(ByVal Str As String, Optional ByVal style As Quatero.Basis.Forms.EvrovanMsgBoxStyle = Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly)
         Dim objMsg As New Quatero.Basis.Forms.EvrovanMsgBox(Str, style, "Yes", "No", "!!! Hinweis !!!", "FormName", "Tag")
         objutil.setlocation(objMsg, Me)
         objMsg.ShowDialog()

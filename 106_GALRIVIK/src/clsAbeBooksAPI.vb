@@ -390,8 +390,8 @@ Public Class clsAbeBooksAPI
         ArtikelHandler.GefundeneArtikel_AbeBooks.Add(Artikel)
         ' Control.Invoke runs the form update on the form's thread and waits until it has
         ' finished.
-        MainForm.Invoke(New Artikel_Suchen.Delegate_ArtikeltoForm(AddressOf MainForm.AddArtikelToForm), New Object() {Artikel})
-        MainForm.Invoke(New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf MainForm.setHighlight), New Object() {MainForm.cmd_AbeBooks, intAnzahlGefunden})
+        MainForm.Invoke(New Artikel_Suchen.Delegate_ArtikeltoForm(AddressOf MainForm.AddArtikelToForm.Invoke), New Object() {Artikel})
+        MainForm.Invoke(New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf MainForm.setHighlight.Invoke), New Object() {MainForm.cmd_AbeBooks, intAnzahlGefunden})
     End Sub
 
     Private Function getNetResult(ByVal Abfrage As String, ByVal TimeOutValue As Integer) As String

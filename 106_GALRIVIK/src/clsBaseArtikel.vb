@@ -5,7 +5,7 @@ Imports GALRIVIK.ObjectHandler
 ''' marked NonSerialized.
 ''' </summary>
 <Serializable()> _
-Public Class clsBaseArtikel
+Partial Public Class clsBaseArtikel
     Implements ICloneable
 
     ''' <summary>
@@ -1878,8 +1878,8 @@ Public Class clsBaseArtikel
             ' The lookup runs only when customer management is active and Abholername passes
             ' checkKundennummer. Otherwise the method returns whatever Kundenadresse already
             ' holds, which can be Nothing.
-            If Kundenverwaltung.isKundenVerwaltungAktiv() AndAlso Kundenverwaltung.checkIsKundennummer(Abholername) Then
-                Kundenadresse = Kundenverwaltung.getKundenAdresse(Abholername, True)
+            If ObjectHandler.Extensions.Kundenverwaltung.isKundenVerwaltungAktiv() AndAlso ObjectHandler.Extensions.Kundenverwaltung.checkIsKundennummer(Abholername) Then
+                Kundenadresse = ObjectHandler.Extensions.Kundenverwaltung.getKundenAdresse(Abholername, True)
             End If
         End If
         Return Kundenadresse
@@ -2052,7 +2052,7 @@ Public Class clsBaseArtikel
         artikelstruct.KdGruppe = 2
         ' The customer number comes from Online_KundenID, not from this item's KundenID or
         ' BELLETRA_KundenNr.
-        artikelstruct.KdNummer = Online_KundenID
+        artikelstruct.KdNummer = ObjectHandler.GlobaleVariablen.Online_KundenID
 
         artikelstruct.Ausgabe = Band
         artikelstruct.Autor = Autoren(0).Name
@@ -2063,7 +2063,7 @@ Public Class clsBaseArtikel
         If Me.Image IsNot Nothing AndAlso Image IsNot My.Resources.Buch Then
             Dim im_converter As New ImageConverter()
             artikelstruct.Bild.buf = im_converter.ConvertTo(Me.Image, GetType(Byte()))
-            artikelstruct.Bild.BildTyp = BelleTra.WebService.SOAP.BildTyp.JPEG
+            artikelstruct.Bild.BildTyp = BelleTra.WebService.SOAP.BildTyp.jpg
         Else
             artikelstruct.Bild.URL = Me.ImageURL
         End If

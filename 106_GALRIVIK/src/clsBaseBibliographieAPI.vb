@@ -53,7 +53,7 @@ Public MustInherit Class clsBaseBibliographieAPI
         Try
             ' Invoke runs the update on the UI thread. Any failure of that call is swallowed, so a
             ' status message can never abort a search.
-            ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_SetInfoLeiste(AddressOf ObjectHandler.MainForm.SetInfoLeiste), Nachricht, Typ)
+            ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_SetInfoLeiste(AddressOf ObjectHandler.MainForm.SetInfoLeiste.Invoke), Nachricht, Typ)
         Catch ex As Exception
 
         End Try
@@ -61,7 +61,7 @@ Public MustInherit Class clsBaseBibliographieAPI
 
     Public Sub UpdateHighlighting(ByRef cmd As ToolStripButton, ByVal DB As String, ByVal lst As List(Of clsBaseArtikel))
         ' Unlike UpdateInfoLeiste, exceptions from Invoke reach the caller here.
-        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight), cmd, DB, lst)
+        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight.Invoke), cmd, lst.Count)
     End Sub
 
 

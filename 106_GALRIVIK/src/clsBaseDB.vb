@@ -156,7 +156,9 @@ Public MustInherit Class clsBaseDB
             ' The file has to exist before Open, because FailIfMissing makes Open throw on a
             ' missing file instead of creating an empty database without tables.
             If withCreate Then createDB(path)
-            obj.ConnectionString = "Data Source=" & path & ";Version=3;Password=<DB_PASSWORD>;FailIfMissing=True;"
+            ' The stores are encrypted with the provider's Windows codec; its other builds have none,
+            ' so there the files are kept unencrypted.
+            obj.ConnectionString = "Data Source=" & path & ";Version=3;" & If(Environment.OSVersion.Platform = PlatformID.Win32NT, "Password=<DB_PASSWORD>;", "") & "FailIfMissing=True;"
             Try
                 obj.Open()
                 If obj.State = ConnectionState.Open Then
@@ -286,7 +288,7 @@ Public MustInherit Class clsBaseDB
     ''' Columnname, Table and Crit are inserted into the SQL text unchanged, so values in Crit must
     ''' already be quoted and escaped by the caller. The result is always a string.
     ''' </summary>
-    Public Function DLookup(Columnname As String, Table As String, Crit As String, MultipleRowsAllowed As Boolean, objcon As SQLiteConnection) As Object
+    Public Function DLookup(Columnname As String, Table As String, Optional Crit As String = "", Optional MultipleRowsAllowed As Boolean = False, Optional objcon As SQLiteConnection = Nothing) As Object
         Dim strSql As String
         Dim dt As New DataTable
         Dim dr As DataRow

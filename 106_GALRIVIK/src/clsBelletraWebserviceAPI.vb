@@ -483,14 +483,14 @@ Public Class clsBelletraWebserviceAPI
 
                 ' Invoke runs AddArtikelToForm on the main form's UI thread and waits for it. This
                 ' keeps control updates off the search thread.
-                ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_ArtikeltoForm(AddressOf ObjectHandler.MainForm.AddArtikelToForm), Artikel)
+                ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_ArtikeltoForm(AddressOf ObjectHandler.MainForm.AddArtikelToForm.Invoke), Artikel)
 
             Case BelletraWebserviceSuchtyp.Gesuche
 
                 ArtikelHandler.GefundeneArtikel_BelletraGesuche.Add(Artikel)
 
                 If Not Me.AutoSearch Then
-                    ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_ArtikeltoForm(AddressOf ObjectHandler.MainForm.AddArtikelToForm), Artikel)
+                    ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_ArtikeltoForm(AddressOf ObjectHandler.MainForm.AddArtikelToForm.Invoke), Artikel)
                 Else
                     ' In AutoSearch mode requests go to fertigeArtikel instead of the search
                     ' window.
@@ -505,12 +505,12 @@ Public Class clsBelletraWebserviceAPI
             Case BelletraWebserviceSuchtyp.Angebote
                 Select Case curDB
                     Case SuchArt.DB_BELLETRA_ANGEBOTE
-                        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight), ObjectHandler.MainForm.cmd_BelletraWebserviceAngebote, intAnzahlGefunden)
+                        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight.Invoke), ObjectHandler.MainForm.cmd_BelletraWebserviceAngebote, intAnzahlGefunden)
                     Case SuchArt.DB_BELLETRA_LIBRASANGEBOTE
-                        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight), ObjectHandler.MainForm.cmd_BelletraWebserviceBelletra, intAnzahlGefunden)
+                        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight.Invoke), ObjectHandler.MainForm.cmd_BelletraWebserviceBelletra, intAnzahlGefunden)
                 End Select
             Case BelletraWebserviceSuchtyp.Gesuche
-                ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight), ObjectHandler.MainForm.cmd_BelletraWebserviceGesuche, intAnzahlGefunden)
+                ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight.Invoke), ObjectHandler.MainForm.cmd_BelletraWebserviceGesuche, intAnzahlGefunden)
 
         End Select
 

@@ -42,11 +42,11 @@ Public Class clsBelletraWebserviceKrit
         Select Case objWeb.curDB
 
             Case SuchArt.DB_BELLETRA_LIBRASANGEBOTE
-                addKritAngebote("434", AngebotsSuchEnum.Kunden_Nr)
-                addKritAngebote("2", AngebotsSuchEnum.Kunden_Grp_Id)
+                addKritAngebote("434", AngebotsSuchEnum.KdNummer)
+                addKritAngebote("2", AngebotsSuchEnum.KdGruppe)
 
             Case SuchArt.DB_BELLETRA_ANGEBOTE
-                addKritAngebote("2", AngebotsSuchEnum.Kunden_Grp_Id)
+                addKritAngebote("2", AngebotsSuchEnum.KdGruppe)
         End Select
         Return SuchListeAngebot
     End Function
@@ -83,13 +83,13 @@ Public Class clsBelletraWebserviceKrit
 
                 ElseIf wortliste(i).Contains(SuchArt.kritAutor) Then
 
-                    addKritAngebote(Replace(wortliste(i), SuchArt.kritAutor, ""), AngebotsSuchEnum.Autor_Nachname)
+                    addKritAngebote(Replace(wortliste(i), SuchArt.kritAutor, ""), AngebotsSuchEnum.Autor)
                 ElseIf wortliste(i).Contains(SuchArt.kritISBN) Or wortliste(i).Contains(SuchArt.kritEAN) Then
 
                     addKritAngebote(Replace(wortliste(i), SuchArt.kritISBN, "").Replace(SuchArt.kritEAN, ""), AngebotsSuchEnum.isbn)
                 ElseIf wortliste(i).Contains(SuchArt.kritVerlag) Then
 
-                    addKritAngebote(Replace(wortliste(i), SuchArt.kritVerlag, ""), AngebotsSuchEnum.Verlagsname)
+                    addKritAngebote(Replace(wortliste(i), SuchArt.kritVerlag, ""), AngebotsSuchEnum.Verlag)
                 ElseIf wortliste(i).Contains(SuchArt.kritTitel) Then
 
                     addKritAngebote(Replace(wortliste(i), SuchArt.kritTitel, ""), AngebotsSuchEnum.Titel)
@@ -98,10 +98,10 @@ Public Class clsBelletraWebserviceKrit
                     addKritAngebote(Replace(wortliste(i), SuchArt.kritBesonderheiten, ""), AngebotsSuchEnum.Besonderheiten)
                 ElseIf wortliste(i).Contains(SuchArt.kritArtikelNr) Then
 
-                    addKritAngebote(Replace(wortliste(i), SuchArt.kritArtikelNr, ""), AngebotsSuchEnum.Artikel_Nr)
+                    addKritAngebote(Replace(wortliste(i), SuchArt.kritArtikelNr, ""), AngebotsSuchEnum.ArtikelNummer)
                 ElseIf wortliste(i).Contains(SuchArt.kritOrt) Then
 
-                    addKritAngebote(Replace(wortliste(i), SuchArt.kritOrt, ""), AngebotsSuchEnum.Freies_Feld_02)
+                    addKritAngebote(Replace(wortliste(i), SuchArt.kritOrt, ""), AngebotsSuchEnum.Ort)
                 ElseIf wortliste(i).Contains(SuchArt.kritKundengruppe) Or wortliste(i).Contains(SuchArt.kritKundenNr) Then
 
 
@@ -119,11 +119,11 @@ Public Class clsBelletraWebserviceKrit
         Select Case objWeb.curDB
 
             Case SuchArt.DB_BELLETRA_LIBRASANGEBOTE
-                addKritAngebote("434", AngebotsSuchEnum.Kunden_Nr)
-                addKritAngebote("2", AngebotsSuchEnum.Kunden_Grp_Id)
+                addKritAngebote("434", AngebotsSuchEnum.KdNummer)
+                addKritAngebote("2", AngebotsSuchEnum.KdGruppe)
 
             Case SuchArt.DB_BELLETRA_ANGEBOTE
-                addKritAngebote("2", AngebotsSuchEnum.Kunden_Grp_Id)
+                addKritAngebote("2", AngebotsSuchEnum.KdGruppe)
         End Select
     End Sub
 
@@ -147,7 +147,7 @@ Public Class clsBelletraWebserviceKrit
         Else
             Dim tmpStruct As New GesuchsSuchItemStruct
             tmpStruct.SuchString = "2"
-            tmpStruct.SuchTyp = GesuchsSuchEnum.Kundengruppe
+            tmpStruct.SuchTyp = GesuchsSuchEnum.KdGruppe
             SuchListeGesuche.Add(tmpStruct)
             Return SuchListeGesuche
         End If
@@ -175,27 +175,27 @@ Public Class clsBelletraWebserviceKrit
                 If wortliste(i).Contains(SuchArt.kritStichwort) Then
 
                     If erweiterteSuche Then
-                        addKritGesuche(Replace(wortliste(i), SuchArt.kritStichwort, ""), GesuchsSuchEnum.VolltextInFuerTitelInsKeywords)
+                        addKritGesuche(Replace(wortliste(i), SuchArt.kritStichwort, ""), GesuchsSuchEnum.VollText)
                     Else
                         addKritGesuche(Replace(wortliste(i), SuchArt.kritStichwort, ""), GesuchsSuchEnum.Titel)
                     End If
                 ElseIf wortliste(i).Contains(SuchArt.kritVolltext) Then
-                    addKritGesuche(Replace(wortliste(i), SuchArt.kritVolltext, ""), GesuchsSuchEnum.VolltextInFuerTitelInsKeywords)
+                    addKritGesuche(Replace(wortliste(i), SuchArt.kritVolltext, ""), GesuchsSuchEnum.VollText)
                 ElseIf wortliste(i).Contains(SuchArt.kritISBN) Or wortliste(i).Contains(SuchArt.kritEAN) Then
 
-                    addKritGesuche(Replace(wortliste(i), SuchArt.kritISBN, "").Replace(SuchArt.kritEAN, ""), GesuchsSuchEnum.ISBN13)
+                    addKritGesuche(Replace(wortliste(i), SuchArt.kritISBN, "").Replace(SuchArt.kritEAN, ""), GesuchsSuchEnum.ISBN)
                 ElseIf wortliste(i).Contains(SuchArt.kritTitel) Then
 
                     addKritGesuche(Replace(wortliste(i), SuchArt.kritTitel, ""), GesuchsSuchEnum.Titel)
                 ElseIf wortliste(i).Contains(SuchArt.kritBesonderheiten) Then
 
-                    addKritGesuche(Replace(wortliste(i), SuchArt.kritBesonderheiten, ""), GesuchsSuchEnum.Sonstiges)
+                    addKritGesuche(Replace(wortliste(i), SuchArt.kritBesonderheiten, ""), GesuchsSuchEnum.Beschreibung)
                 ElseIf wortliste(i).Contains(SuchArt.kritKundengruppe) Then
 
-                    addKritGesuche(Replace(wortliste(i), SuchArt.kritKundengruppe, ""), GesuchsSuchEnum.Kundengruppe)
+                    addKritGesuche(Replace(wortliste(i), SuchArt.kritKundengruppe, ""), GesuchsSuchEnum.KdGruppe)
                 ElseIf wortliste(i).Contains(SuchArt.kritKundenNr) Then
 
-                    addKritGesuche(Replace(wortliste(i), SuchArt.kritKundenNr, ""), GesuchsSuchEnum.Kunde)
+                    addKritGesuche(Replace(wortliste(i), SuchArt.kritKundenNr, ""), GesuchsSuchEnum.KdNummer)
 
                 End If
             Catch ex As Exception

@@ -310,8 +310,8 @@ Public Class clsBooklookerAPI : Inherits clsBaseBibliographieAPI
     Public Sub AddNewArtikel(ByVal Artikel As clsBaseArtikel)
         ArtikelHandler.GefundeneArtikel_Booklooker.Add(Artikel)
         ' Invoke waits for the UI thread, so each offer is shown before the next one is read.
-        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight), ObjectHandler.MainForm.cmd_Booklooker, intAnzahlGefunden)
-        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_ArtikeltoForm(AddressOf ObjectHandler.MainForm.AddArtikelToForm), Artikel)
+        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight.Invoke), ObjectHandler.MainForm.cmd_Booklooker, intAnzahlGefunden)
+        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_ArtikeltoForm(AddressOf ObjectHandler.MainForm.AddArtikelToForm.Invoke), Artikel)
     End Sub
 
 

@@ -62,7 +62,7 @@ Public Class clsBuchfreundAPI
             .Titel = strWork(2)
             .Untertitel = strWork(3)
             If strWork(4) <> "" Then
-                .Schlagwort = New GALRIVIK.clsBaseCollection
+                .Schlagwort = New clsBaseCollection
                 .Schlagwort.Add(strWork(4))
             End If
             .Verlag = strWork(5)
@@ -381,8 +381,8 @@ _ExitFunction:
 
         ArtikelHandler.GefundeneArtikel_Buchfreund.Add(Artikel)
         ' Control.Invoke runs both UI updates on the form's thread and blocks until they finish.
-        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight), ObjectHandler.MainForm.cmd_Buchfreund, intAnzahlGefunden)
-        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_ArtikeltoForm(AddressOf ObjectHandler.MainForm.AddArtikelToForm), New Object() {Artikel})
+        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight.Invoke), ObjectHandler.MainForm.cmd_Buchfreund, intAnzahlGefunden)
+        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_ArtikeltoForm(AddressOf ObjectHandler.MainForm.AddArtikelToForm.Invoke), New Object() {Artikel})
 
     End Sub
 

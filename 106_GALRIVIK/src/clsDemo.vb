@@ -7,7 +7,7 @@ Public Class clsDemo
     Dim objCrypt As New clsCrypt
     ' A registered install skips the demo date check entirely.
     If isRegistred() Then Return True
-    Dim strDemo_OK As String = REG.getDE_MODE("Fehler")
+    Dim strDemo_OK As String = ObjectHandler.GlobaleVariablen.REG.getDE_MODE("Fehler")
     ' "Fehler" is the default returned when no demo value is stored.
     If strDemo_OK = "Fehler" Then Return False
 
@@ -45,7 +45,7 @@ Public Class clsDemo
 
   Public Function getDemoExpirationInDays() As String
     Dim objCrypt As New clsCrypt
-    Dim strDemo_OK As String = REG.getDE_MODE("Fehler")
+    Dim strDemo_OK As String = ObjectHandler.GlobaleVariablen.REG.getDE_MODE("Fehler")
     If strDemo_OK = "Fehler" Then Return "0"
 
     strDemo_OK = objCrypt.DeCryptNumericbased(strDemo_OK)
@@ -72,12 +72,12 @@ Public Class clsDemo
     Dim objCrypt As New clsCrypt
     ' ToString here and Convert.ToDateTime when reading both use the current culture.
     Dim strDEMO_OK As String = objCrypt.CryptNumericbased(strDemo & to30Days.ToString)
-    REG.setDE_MODE(strDEMO_OK)
+    ObjectHandler.GlobaleVariablen.REG.setDE_MODE(strDEMO_OK)
   End Sub
 
   Private Function isRegistred() As Boolean
     Dim objCrypt As New clsCrypt
-    Dim strRegState As String = objCrypt.DeCryptNumericbased(REG.getRE_MODE(""))
+    Dim strRegState As String = objCrypt.DeCryptNumericbased(ObjectHandler.GlobaleVariablen.REG.getRE_MODE(""))
     If strRegState.Contains("zendeRix_") Then
       ' The install counts as registered only when the decrypted value is the marker followed by
       ' exactly "1".

@@ -1457,14 +1457,14 @@ nextone:
             'Artikel die mit Kontrollfeld kommen sollen
             'bzw bereits eingetragen wurden.
             If lst.Count > 0 Then
-                Dim dlg = New Quatero.Basis.Forms.EvrovanMsgBox("Soll der Warenkorb oder nur der aktuell ausgwählte Artikel aus der Liste der gefundenen Titel übertragen werden?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.YesNoCancel, "Warenkorb übertragen", "markierten Artikel übertragen", "Bestellvorgang", "FormName", "Tag")
+                Dim dlg = New Quatero.Basis.Forms.EvrovanMsgBox("Soll der Warenkorb oder nur der aktuell ausgwählte Artikel aus der Liste der gefundenen Titel übertragen werden?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Warenkorb übertragen", "markierten Artikel übertragen", "Bestellvorgang", "FormName", "Tag")
 
                 ' Outside MitFrage the dialog is not shown, and Modus alone picks the branch.
                 ' Cancel matches neither branch, leaves ColArtikel empty and so orders nothing.
                 If Modus = Bestellmodus.MitFrage Then
                     dlg.ShowDialog()
                 End If
-                If dlg.Result = Quatero.Basis.Forms.EvrovanMsgBoxResult.Yes Or Modus = Bestellmodus.WarenkorbUebertragen Then 'Warenkorb übertragen
+                If dlg.Result = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Or Modus = Bestellmodus.WarenkorbUebertragen Then 'Warenkorb übertragen
 
                     'checke, die markierten  Artikel und füge nur diese hinzu wenn also nur die markten Artikel im Warenkorb liegen, ansonsten bitte alle dort vorhanden Artikel hinzufügen
                     For i As Integer = 0 To ArtikelHandler.Warenkorb.Count - 1
@@ -1482,7 +1482,7 @@ nextone:
                     End If
 
                     Bestelldatensatzuebergabe = True
-                ElseIf dlg.Result = Quatero.Basis.Forms.EvrovanMsgBoxResult.No Or Modus = Bestellmodus.ArtikelAusListeUebertragen Then 'nur ausgewählter artikel
+                ElseIf dlg.Result = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanNo Or Modus = Bestellmodus.ArtikelAusListeUebertragen Then 'nur ausgewählter artikel
                     '15.11.2013
                     'vor dem Übertragen genau checken, wie viele Artikel weitergegeben werden: nur einer oder alle - daher hier mit einer for-next Schleife arbeiten
                     For i As Integer = 0 To lst.Count - 1

@@ -244,9 +244,9 @@ Public Class clsGrunddaten
 
         If (Allgemein.isKoeSetup) Then
             startKoeConfigWizzard()
-            REG.setNetStart(False)
+            ObjectHandler.GlobaleVariablen.REG.setNetStart(False)
         ElseIf (b) Then
-            REG.setNetStart(False)
+            ObjectHandler.GlobaleVariablen.REG.setNetStart(False)
 
             objDemo.CreateDemoReg()
 
@@ -323,7 +323,7 @@ Public Class clsGrunddaten
     End Sub
 
     Sub ShowWelcomeScreen()
-        If Not REG.getHideWelcomeScreen("false") Then
+        If Not ObjectHandler.GlobaleVariablen.REG.getHideWelcomeScreen("false") Then
             My.Forms.Welcome.ShowDialog()
         End If
     End Sub

@@ -8,7 +8,7 @@ Imports System.Xml.Serialization
 Imports System.Data.OleDb.OleDbConnection
 Imports System.Data.Odbc
 Imports System.Text.RegularExpressions
-Imports GALRIVIK.KNVWebserviceV2
+Imports LiBraSBiblio.KNVWebserviceV2
 Imports Microsoft.Office.Interop.Excel
 
 Public Class clsKNVAPI
@@ -1459,7 +1459,7 @@ Public Class clsKNVAPI
         Try
             ' The form is always called, on its own thread through Invoke. When the login or the
             ' call fails, it receives an empty WSCallResponse. Exceptions from Invoke are ignored.
-            frmRegister.Invoke(New Register.Delegate_RegisterResponseKNV(AddressOf frmRegister.AddRegisterKNV), var)
+            frmRegister.Invoke(New Register.Delegate_RegisterResponseKNV(AddressOf frmRegister.AddRegisterKNV.Invoke), var)
         Catch ex As Exception
 
         End Try
@@ -1478,16 +1478,16 @@ Public Class clsKNVAPI
             Select Case curDB
                 Case SuchArt.DB_KNV
                     ArtikelHandler.GefundeneArtikel_KNV.Add(Artikel)
-                    ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight), ObjectHandler.MainForm.cmd_KNV, intAnzahlGefunden)
+                    ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight.Invoke), ObjectHandler.MainForm.cmd_KNV, intAnzahlGefunden)
                 Case SuchArt.DB_KNVBG
                     ArtikelHandler.GefundeneArtikel_KNVBG.Add(Artikel)
-                    ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight), ObjectHandler.MainForm.cmd_KNVBG, intAnzahlGefunden)
+                    ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight.Invoke), ObjectHandler.MainForm.cmd_KNVBG, intAnzahlGefunden)
                 Case Else
                     ArtikelHandler.GefundeneArtikel_KNV.Add(Artikel)
 
             End Select
 
-            ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_ArtikeltoForm(AddressOf ObjectHandler.MainForm.AddArtikelToForm), Artikel)
+            ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_ArtikeltoForm(AddressOf ObjectHandler.MainForm.AddArtikelToForm.Invoke), Artikel)
 
         Catch ex As Exception
 

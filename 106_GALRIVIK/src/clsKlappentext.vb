@@ -97,7 +97,7 @@ Public Class clsKlappentext
         If Not Trim(aArtikel.Klappentext) = "" And blnUpdate Then
             ' This runs on the worker thread, so the detail view is updated through Invoke on its
             ' own thread, and only when a blurb was found and an update was requested.
-            aDetailansicht.Invoke(New Artikel_Suchen_Einzel.Delegate_LoadArtikelData(AddressOf aDetailansicht.LoadArtikelData), aArtikel, Grunddaten.Allgemein.RabattImmerAnzeigen, True)
+            aDetailansicht.Invoke(New Artikel_Suchen_Einzel.Delegate_LoadArtikelData(AddressOf aDetailansicht.LoadArtikelData.Invoke), aArtikel, Grunddaten.Allgemein.RabattImmerAnzeigen, True)
 
         End If
         WaitHandler.close()

@@ -362,7 +362,7 @@ Public Class clsLibrasAPI
         ArtikelHandler.GefundeneArtikel_Libras.Add(Artikel)
         ' Invoke runs on the form's UI thread and waits for it, so each article appears before the
         ' hit count is updated.
-        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_ArtikeltoForm(AddressOf ObjectHandler.MainForm.AddArtikelToForm), Artikel)
-        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight), ObjectHandler.MainForm.cmd_Libras, ArtikelHandler.GefundeneArtikel_Libras.Count)
+        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_ArtikeltoForm(AddressOf ObjectHandler.MainForm.AddArtikelToForm.Invoke), Artikel)
+        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight.Invoke), ObjectHandler.MainForm.cmd_Libras, ArtikelHandler.GefundeneArtikel_Libras.Count)
     End Sub
 End Class

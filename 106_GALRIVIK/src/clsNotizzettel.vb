@@ -84,7 +84,7 @@ Public Class clsNotizzettel
 
             ' Without a question Anwort is never set; Not withQuestion alone carries the
             ' condition.
-            If Not withQuestion Or Anwort = EvrovanMsgBoxResult.Yes Then
+            If Not withQuestion Or Anwort = EvrovanMsgBoxResult.EvrovanYes Then
                 LogDB.LogEintrag(LOGMODUL.NOTIZZETTEL, "Notizzettel löschen via Button")
                 Dim deletepath As String
                 deletepath = NotizzettelPath

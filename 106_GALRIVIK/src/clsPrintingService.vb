@@ -1,4 +1,4 @@
-Imports combit.ListLabel16
+Imports combit.ListLabel25
 ''' <summary>
 ''' Fills List &amp; Label templates with company, customer and article data, then prints, previews
 ''' or exports them, or opens them in the designer. All methods share one ListLabel instance through

@@ -220,8 +220,8 @@ Public Class clsUmbreitAPI
 
         ' Invoke runs on the UI thread and waits, so each article is shown before the next record
         ' is read.
-        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight), ObjectHandler.MainForm.cmd_Umbreit, intAnzahlGefunden)
-        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_ArtikeltoForm(AddressOf ObjectHandler.MainForm.AddArtikelToForm), Artikel)
+        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight.Invoke), ObjectHandler.MainForm.cmd_Umbreit, intAnzahlGefunden)
+        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_ArtikeltoForm(AddressOf ObjectHandler.MainForm.AddArtikelToForm.Invoke), Artikel)
     End Sub
 
     Protected Overrides Function EndeSucheErreicht() As Boolean

@@ -52,7 +52,7 @@ Public Class clsUpdate
             If objUtil.showMessageYesNo("Es wurde ein neues Update von Version " & Application.ProductVersion.ToString & " auf Version " & strversion & " gefunden.", "Neues Update", "Update installieren", "Nicht installieren", MessageBoxStyle.Standard) = vbYes Then
                 If objUtil.IsAdmin = False Then
                     If objUtil.showMessageYesNo("Sie haben keine Administrationsrechte. Soll das Update wirklich installiert werden? Das kann zu unerwarteten Fehler führen!", "Update", "Update abbrechen", "Update fortsetzen", MessageBoxStyle.PictureCritical) = vbYes Then Exit Sub
-                    Call LogEintrag(LOGMODUL.BIBLIO, "UPDATE MELDUNG: KEINE ADMIN RECHTE! INSTALLATION WURDE VOM BENUTZER TROTZDEM FORTGESETZT")
+                    Call LogDB.LogEintrag(LOGMODUL.BIBLIO, "UPDATE MELDUNG: KEINE ADMIN RECHTE! INSTALLATION WURDE VOM BENUTZER TROTZDEM FORTGESETZT")
                 End If
                 UpdateInfoNetzwerkInstallation()
                 Call DownloadUpdate()
@@ -69,7 +69,7 @@ Public Class clsUpdate
                 If blnSameVersionOK Then
                     If objUtil.IsAdmin = False Then
                         If objUtil.showMessageYesNo("Sie haben keine Administrationsrechte. Soll das Update wirklich installiert werden? Das kann zu unerwarteten Fehler führen!", "Update", "Update abbrechen", "Update fortsetzen", MessageBoxStyle.PictureCritical) = vbYes Then Exit Sub
-                        Call LogEintrag(LOGMODUL.BIBLIO, "UPDATE MELDUNG: KEINE ADMIN RECHTE! INSTALLATION WURDE VOM BENUTZER TROTZDEM FORTGESETZT")
+                        Call LogDB.LogEintrag(LOGMODUL.BIBLIO, "UPDATE MELDUNG: KEINE ADMIN RECHTE! INSTALLATION WURDE VOM BENUTZER TROTZDEM FORTGESETZT")
                     End If
                     UpdateInfoNetzwerkInstallation()
                     Call DownloadUpdate()

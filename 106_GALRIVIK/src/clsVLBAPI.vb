@@ -434,7 +434,7 @@ Public Class clsVLBAPI
 
         Try
 
-            frmRegister.Invoke(New Register.Delegate_RegisterResponseVLB(AddressOf frmRegister.AddRegisterVLB), objREG)
+            frmRegister.Invoke(New Register.Delegate_RegisterResponseVLB(AddressOf frmRegister.AddRegisterVLB.Invoke), objREG)
 
         Catch ex As Exception
 
@@ -769,16 +769,16 @@ Public Class clsVLBAPI
             Case SuchArt.DB_VLB
                 ArtikelHandler.GefundeneArtikel_VLB.Add(Artikel)
                 ObjectHandler.MainForm.Invoke(
-                    New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight),
+                    New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight.Invoke),
                     ObjectHandler.MainForm.cmd_VLB, intAnzahlGefunden)
             Case SuchArt.DB_VLB_Schulbuch
                 ArtikelHandler.GefundeneArtikel_VLB_Schulbuch.Add(Artikel)
                 ObjectHandler.MainForm.Invoke(
-                    New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight),
+                    New Artikel_Suchen.Delegate_HighlightAnzahlGefunden(AddressOf ObjectHandler.MainForm.setHighlight.Invoke),
                     ObjectHandler.MainForm.cmd_VLB_Schulbuch, intAnzahlGefunden)
         End Select
 
-        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_ArtikeltoForm(AddressOf ObjectHandler.MainForm.AddArtikelToForm), Artikel)
+        ObjectHandler.MainForm.Invoke(New Artikel_Suchen.Delegate_ArtikeltoForm(AddressOf ObjectHandler.MainForm.AddArtikelToForm.Invoke), Artikel)
 
     End Sub
 

@@ -378,14 +378,14 @@ Public Class frmAddAngebot
                 Dim bitmap As Image = Image.FromFile(ofd_pic.FileName)
                 pic_Image.Image = bitmap
                 artikel.Bild = New BildStruct
-                artikel.Bild.BildTyp = BildTyp.Image
+                artikel.Bild.BildTyp = BildTyp.jpg
                 Dim converter As New System.Drawing.ImageConverter
                 ' The bytes are the image in its encoded format, as sent to the service.
                 artikel.Bild.buf = CType(converter.ConvertTo(bitmap, GetType(Byte())), Byte())  'Byte-Array speichern
             Catch ex As Exception
                 pic_Image.Image = Nothing
                 ' Reset so that a picture that failed to load is not sent.
-                artikel.Bild.BildTyp = BildTyp.UNDEFINED
+                artikel.Bild.BildTyp = BildTyp.keinBild
                 artikel.Bild.buf = Nothing
                 objUtil.showPushInfo("Bild konnte nicht geladen werden. Bitte versuchen Sie ein anderes Bildformat.", 10)
             End Try

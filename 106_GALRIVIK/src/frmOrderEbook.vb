@@ -302,8 +302,8 @@ Public Class frmOrderEbook
     End Sub
 
     Private Sub KundeSuchen()
-        If Extensions.Kundenverwaltung.isKundenVerwaltungAktiv() = True Then
-            Dim adresse As clsKundenAdresse = Extensions.Kundenverwaltung.KundeSuchen(Me.txt_KundenName.Text, False)
+        If ObjectHandler.Extensions.Kundenverwaltung.isKundenVerwaltungAktiv() = True Then
+            Dim adresse As clsKundenAdresse = ObjectHandler.Extensions.Kundenverwaltung.KundeSuchen(Me.txt_KundenName.Text, False)
             ' The fields are only overwritten when the search returned data; otherwise the typed
             ' name stays.
             If adresse.DatenVorhanden = True Then

@@ -190,7 +190,7 @@ Partial Class frmSettings
         Me.cmd_Save.Location = New System.Drawing.Point(235, 32)
         Me.cmd_Save.Name = "cmd_Save"
         Me.cmd_Save.Size = New System.Drawing.Size(230, 23)
-        Me.cmd_Save.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.cmd_Save.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmd_Save.EvrovanClickOnEnter = False
         Me.cmd_Save.EvrovanImageKey = "Speichern"
         Me.cmd_Save.TabIndex = 4
@@ -634,7 +634,7 @@ Partial Class frmSettings
         Me.txt_Firma_UstID.EvrovanDataBoundProzentBox = False
         Me.txt_Firma_UstID.EvrovanFormatEnabled = False
         Me.txt_Firma_UstID.EvrovanFormatString = "#,##0.00"
-        Me.txt_Firma_UstID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ForeingCurrency
+        Me.txt_Firma_UstID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txt_Firma_UstID.EvrovanOnFocusCursorOnTextEnd = False
         Me.txt_Firma_UstID.EvrovanOnFocusTextSelected = False
         Me.txt_Firma_UstID.EvrovanProzentAusgabeAktivieren = False
@@ -655,7 +655,7 @@ Partial Class frmSettings
         Me.txt_Firma_Internet.EvrovanDataBoundProzentBox = False
         Me.txt_Firma_Internet.EvrovanFormatEnabled = False
         Me.txt_Firma_Internet.EvrovanFormatString = "#,##0.00"
-        Me.txt_Firma_Internet.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ForeingCurrency
+        Me.txt_Firma_Internet.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txt_Firma_Internet.EvrovanOnFocusCursorOnTextEnd = False
         Me.txt_Firma_Internet.EvrovanOnFocusTextSelected = False
         Me.txt_Firma_Internet.EvrovanProzentAusgabeAktivieren = False
@@ -676,7 +676,7 @@ Partial Class frmSettings
         Me.txt_Firma_Email.EvrovanDataBoundProzentBox = False
         Me.txt_Firma_Email.EvrovanFormatEnabled = False
         Me.txt_Firma_Email.EvrovanFormatString = "#,##0.00"
-        Me.txt_Firma_Email.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ForeingCurrency
+        Me.txt_Firma_Email.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txt_Firma_Email.EvrovanOnFocusCursorOnTextEnd = False
         Me.txt_Firma_Email.EvrovanOnFocusTextSelected = False
         Me.txt_Firma_Email.EvrovanProzentAusgabeAktivieren = False
@@ -697,7 +697,7 @@ Partial Class frmSettings
         Me.txt_Firma_Fax.EvrovanDataBoundProzentBox = False
         Me.txt_Firma_Fax.EvrovanFormatEnabled = False
         Me.txt_Firma_Fax.EvrovanFormatString = "#,##0.00"
-        Me.txt_Firma_Fax.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ForeingCurrency
+        Me.txt_Firma_Fax.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txt_Firma_Fax.EvrovanOnFocusCursorOnTextEnd = False
         Me.txt_Firma_Fax.EvrovanOnFocusTextSelected = False
         Me.txt_Firma_Fax.EvrovanProzentAusgabeAktivieren = False
@@ -718,7 +718,7 @@ Partial Class frmSettings
         Me.txt_Firma_Telefon.EvrovanDataBoundProzentBox = False
         Me.txt_Firma_Telefon.EvrovanFormatEnabled = False
         Me.txt_Firma_Telefon.EvrovanFormatString = "#,##0.00"
-        Me.txt_Firma_Telefon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ForeingCurrency
+        Me.txt_Firma_Telefon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txt_Firma_Telefon.EvrovanOnFocusCursorOnTextEnd = False
         Me.txt_Firma_Telefon.EvrovanOnFocusTextSelected = False
         Me.txt_Firma_Telefon.EvrovanProzentAusgabeAktivieren = False
@@ -739,7 +739,7 @@ Partial Class frmSettings
         Me.txt_Firma_Ort.EvrovanDataBoundProzentBox = False
         Me.txt_Firma_Ort.EvrovanFormatEnabled = False
         Me.txt_Firma_Ort.EvrovanFormatString = "#,##0.00"
-        Me.txt_Firma_Ort.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ForeingCurrency
+        Me.txt_Firma_Ort.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txt_Firma_Ort.EvrovanOnFocusCursorOnTextEnd = False
         Me.txt_Firma_Ort.EvrovanOnFocusTextSelected = False
         Me.txt_Firma_Ort.EvrovanProzentAusgabeAktivieren = False
@@ -760,7 +760,7 @@ Partial Class frmSettings
         Me.txt_Firma_PLZ.EvrovanDataBoundProzentBox = False
         Me.txt_Firma_PLZ.EvrovanFormatEnabled = False
         Me.txt_Firma_PLZ.EvrovanFormatString = "#,##0.00"
-        Me.txt_Firma_PLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ForeingCurrency
+        Me.txt_Firma_PLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txt_Firma_PLZ.EvrovanOnFocusCursorOnTextEnd = False
         Me.txt_Firma_PLZ.EvrovanOnFocusTextSelected = False
         Me.txt_Firma_PLZ.EvrovanProzentAusgabeAktivieren = False
@@ -781,7 +781,7 @@ Partial Class frmSettings
         Me.txt_Firma_Strasse.EvrovanDataBoundProzentBox = False
         Me.txt_Firma_Strasse.EvrovanFormatEnabled = False
         Me.txt_Firma_Strasse.EvrovanFormatString = "#,##0.00"
-        Me.txt_Firma_Strasse.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ForeingCurrency
+        Me.txt_Firma_Strasse.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txt_Firma_Strasse.EvrovanOnFocusCursorOnTextEnd = False
         Me.txt_Firma_Strasse.EvrovanOnFocusTextSelected = False
         Me.txt_Firma_Strasse.EvrovanProzentAusgabeAktivieren = False
@@ -803,7 +803,7 @@ Partial Class frmSettings
         Me.txt_Firma_Name.EvrovanDataBoundProzentBox = False
         Me.txt_Firma_Name.EvrovanFormatEnabled = False
         Me.txt_Firma_Name.EvrovanFormatString = "#,##0.00"
-        Me.txt_Firma_Name.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ForeingCurrency
+        Me.txt_Firma_Name.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txt_Firma_Name.EvrovanOnFocusCursorOnTextEnd = False
         Me.txt_Firma_Name.EvrovanOnFocusTextSelected = False
         Me.txt_Firma_Name.EvrovanProzentAusgabeAktivieren = False

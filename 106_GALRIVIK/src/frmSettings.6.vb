@@ -216,16 +216,16 @@ Partial Public Class frmSettings
         ' Deutschland clears the search index filter items.
         Select Case cmb_Amazon_Region.SelectedItem.ToString
             Case "Deutschland"
-                AmazonZugang.Region = Enumerations.AmazonRegion.DE
+                AmazonZugang.Region = AmazonRegion.Deutschland
                 propArtikel_Filter.SearchIndex_Filter.Items.Clear()
             Case "Italien"
-                AmazonZugang.Region = Enumerations.AmazonRegion.IT
+                AmazonZugang.Region = AmazonRegion.Italien
             Case "Frankreich"
-                AmazonZugang.Region = Enumerations.AmazonRegion.FR
+                AmazonZugang.Region = AmazonRegion.Frankreich
             Case "USA"
-                AmazonZugang.Region = Enumerations.AmazonRegion.US
+                AmazonZugang.Region = AmazonRegion.USA
             Case "UK"
-                AmazonZugang.Region = Enumerations.AmazonRegion.UK
+                AmazonZugang.Region = AmazonRegion.UK
         End Select
     End Sub
 
@@ -431,13 +431,13 @@ Partial Public Class frmSettings
     Private Sub StandardansichtWechseln(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radio_ListenAnsicht.CheckedChanged, radio_EinzelAnsicht.CheckedChanged, radio_SpaltenAnsicht.CheckedChanged, radio_Coveransicht.CheckedChanged
         Select Case CType(sender, RadioButton).Name
             Case radio_EinzelAnsicht.Name
-                Allgemein.StandardAnsicht = GalrivikAnsicht.Einzeln
+                Allgemein.StandardAnsicht = MaskenModus.Einzel
             Case radio_ListenAnsicht.Name
-                Allgemein.StandardAnsicht = GalrivikAnsicht.Liste
+                Allgemein.StandardAnsicht = MaskenModus.Liste
             Case radio_SpaltenAnsicht.Name
-                Allgemein.StandardAnsicht = GalrivikAnsicht.DetailsUndUebersicht
+                Allgemein.StandardAnsicht = MaskenModus.Spalten
             Case radio_Coveransicht.Name
-                Allgemein.StandardAnsicht = GalrivikAnsicht.Cover
+                Allgemein.StandardAnsicht = MaskenModus.Cover
         End Select
     End Sub
 

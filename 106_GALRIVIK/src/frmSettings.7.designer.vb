@@ -157,7 +157,7 @@ Partial Public Class frmSettings
         Me.cmd_setStandardColors.Location = New System.Drawing.Point(3, 3)
         Me.cmd_setStandardColors.Name = "cmd_setStandardColors"
         Me.cmd_setStandardColors.Size = New System.Drawing.Size(185, 23)
-        Me.cmd_setStandardColors.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.cmd_setStandardColors.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmd_setStandardColors.EvrovanClickOnEnter = False
         Me.cmd_setStandardColors.EvrovanImageKey = "Speichern"
         Me.cmd_setStandardColors.TabIndex = 4

@@ -1,4 +1,4 @@
-Imports combit.ListLabel16
+Imports combit.ListLabel25
 Imports System.ServiceModel
 Imports Quatero.Artikel
 Imports System.Web.Services.Protocols

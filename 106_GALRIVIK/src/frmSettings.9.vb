@@ -1,5 +1,5 @@
 Imports System.IO
-Imports combit.ListLabel16
+Imports combit.ListLabel25
 Imports Quatero.Basis
 Imports Quatero.Basis.Forms
 Imports Quatero.Projekte.Galrivik.Order
@@ -425,14 +425,14 @@ Partial Public Class frmSettings
             check_BELLETRA_AngeboteGesucheEinstellenAktiv.Checked =
                 objBelletra.addAnbieter(Grunddaten.BelletraZugang.AnbieterAdresse.toAnbieterStruct,
                                        ObjectHandler.GlobaleVariablen.Online_KundenID,
-                                       BelleTra.WebService.WebService.KundenGruppe.Verlag)
+                                       BelleTra.WebService.WebService.KundenGruppe.Galrivik)
 
             ' Customer number and customer group are written only after a successful registration.
             ' On failure the values stored before remain.
             If check_BELLETRA_AngeboteGesucheEinstellenAktiv.Checked Then
                 '-- Registrieren erfolgreich-
                 Grunddaten.BelletraZugang.RegistrierteKundenNr = ObjectHandler.GlobaleVariablen.Online_KundenID
-                Grunddaten.BelletraZugang.AnbieterAdresse.KdGruppe = BelleTra.WebService.WebService.KundenGruppe.Verlag
+                Grunddaten.BelletraZugang.AnbieterAdresse.KdGruppe = BelleTra.WebService.WebService.KundenGruppe.Galrivik
                 Grunddaten.BelletraZugang.AnbieterAdresse.KdNummer = CInt(ObjectHandler.GlobaleVariablen.Online_KundenID)
                 objUtil.showPushInfo(
                     "Diese GALRIVIK Installation wurde erfolgreich für das Hinzufügen und kaufen von Angeboten registriert.",
@@ -543,8 +543,8 @@ Partial Public Class frmSettings
     Private Sub pfadReset()
         ' Two confirmations are needed before any path changes. Any answer other than Yes to
         ' either box leaves all paths untouched.
-        If EvrovanMsgBox.Show("Sollen alle Pfad auf Standardpfade zurückgesetzt werden? Diese Funktion sollte nur bei Umstellung von 32-Bit auf 64-Bit Systemen aufgerufen werden. Wirklich fortsetzen?", EvrovanMsgBoxStyle.YesNo, "Auf 64Bit Pfade umstellen", "Abbrechen") = EvrovanMsgBoxResult.Yes Then
-            If EvrovanMsgBox.Show("ACHTUNG: Alle lokalen Pfade werden überschrieben und auf Standardpfade angepasst. Wollen Sie wirklich fortsetzen?", EvrovanMsgBoxStyle.Exclamation Or EvrovanMsgBoxStyle.YesNo, "Pfade jetzt umstellen", "Abbrechen") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Sollen alle Pfad auf Standardpfade zurückgesetzt werden? Diese Funktion sollte nur bei Umstellung von 32-Bit auf 64-Bit Systemen aufgerufen werden. Wirklich fortsetzen?", EvrovanMsgBoxStyle.ButtonYesNo, "Auf 64Bit Pfade umstellen", "Abbrechen") = EvrovanMsgBoxResult.EvrovanYes Then
+            If EvrovanMsgBox.Show("ACHTUNG: Alle lokalen Pfade werden überschrieben und auf Standardpfade angepasst. Wollen Sie wirklich fortsetzen?", EvrovanMsgBoxStyle.PictureExclamation Or EvrovanMsgBoxStyle.ButtonYesNo, "Pfade jetzt umstellen", "Abbrechen") = EvrovanMsgBoxResult.EvrovanYes Then
                 ' Each path is replaced only if shouldReplacePath accepts its current text, so
                 ' paths outside the program folders survive the reset. Both the text box and the
                 ' stored setting are written, so the dialog shows what is saved.

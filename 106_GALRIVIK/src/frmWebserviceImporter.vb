@@ -19,7 +19,7 @@ Public Class frmWebserviceImporter
 
     Private lstImportedArtikel As List(Of ArtikelStruct)
 
-    Const aktServer As BelleTra.WebService.WebService.ServerNrEnum = BelleTra.WebService.WebService.ServerNrEnum.SYNERGY_2000
+    Const aktServer As BelleTra.WebService.WebService.ServerNrEnum = BelleTra.WebService.WebService.ServerNrEnum.ProduktivLinux
 
 
     Private Sub ImportCSV_Load(sender As Object, e As EventArgs) Handles Me.Load
@@ -200,12 +200,12 @@ Public Class frmWebserviceImporter
                         NewArtikel.MwStArt = TypMWSTArt.voll
 
                     Case "0,07", "7"
-                        NewArtikel.MwStArt = TypMWSTArt.ermaessigt
+                        NewArtikel.MwStArt = TypMWSTArt.Halb
 
                     Case "0,00", "0"
-                        NewArtikel.MwStArt = TypMWSTArt.frei
+                        NewArtikel.MwStArt = TypMWSTArt.Ohne
                     Case Else
-                        NewArtikel.MwStArt = TypMWSTArt.nichts
+                        NewArtikel.MwStArt = TypMWSTArt.NichtDefiniert
                 End Select
             Else
                 'Auswahl aus Dropdown
@@ -307,7 +307,7 @@ Public Class frmWebserviceImporter
         Dim max As Long = Me.lstImportedArtikel.Count
         prg_Status.Maximum = max : prg_Status.Minimum = 0
         ' One service object is used for all batches of this upload.
-        Dim obj As New BelleTra.WebService.WebService(3, BelleTra.WebService.WebService.KundenGruppe.Zwischenhändler_Rabatt_1, CInt(Me.txt_KundenNr.Text))
+        Dim obj As New BelleTra.WebService.WebService(3, BelleTra.WebService.WebService.KundenGruppe.Galrivik, CInt(Me.txt_KundenNr.Text))
 
         For zahl As Integer = 0 To Me.lstImportedArtikel.Count - 1
 

@@ -10,7 +10,7 @@ Public Enum LibrasFTP_ReturnCode
     FTPUploadFehler = 1
 End Enum
 
-Public Class LibrasFTPDLL
+Partial Public Class LibrasFTPDLL
     Private m_Host As String = ""
     Private m_User As String = ""
     Private m_Password As String = ""
