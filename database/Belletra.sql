@@ -1618,7 +1618,7 @@ ALTER TABLE [dbo].[Artikel] ADD [MengenEinheit] VARCHAR(MAX) NULL;
 ALTER TABLE [dbo].[Artikel] ADD [KeinEtikett] BIT NULL;
 GO
 -- Kasse_AbschlussSummen (AbschlussDaten.Get_AbschlussDaten in 018_QuateroKasseDaten): one total over the
--- registers' receipts of the period (not parked, not cancelled; one cashier when given) by @IN_Art
+-- registers' receipts of the period (not parked, not cancelled; one cashier when one above 0 is given) by @IN_Art
 -- (AbschlussDaten.DatenArt_Abschluss): 1 customers (receipts), 7/8/9 sales at the full/reduced/no VAT rate,
 -- 32/42 all sales (optionally of one payment type), and per payment type (KassenZahlungen.ZahlungsArt:
 -- 0 cash, 1 direct debit, 2 credit card, 3 EC, 4 Maestro, 6 book cheque) the amount (25-29, 40) or the
@@ -1635,22 +1635,22 @@ BEGIN
     IF @IN_Art = 1
         SELECT COUNT(*) FROM KassenBelege b
         WHERE b.KassenNr >= @IN_KassenNr AND b.KassenNr <= @IN_BisKassenNr AND b.Datum >= @IN_VonDatum AND b.Datum <= @IN_BisDatum
-          AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0 AND (ISNULL(@IN_Kassierer, 0) = 0 OR b.KassiererNummer = @IN_Kassierer)
+          AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0 AND (ISNULL(@IN_Kassierer, 0) <= 0 OR b.KassiererNummer = @IN_Kassierer)
     ELSE IF @IN_Art IN (7, 8, 9, 32)
         SELECT ISNULL(SUM(v.Gesamt), 0) FROM KassenVorgänge v JOIN KassenBelege b ON b.KassenNr = v.KassenNr AND b.BelegNr = v.BelegNr
         WHERE b.KassenNr >= @IN_KassenNr AND b.KassenNr <= @IN_BisKassenNr AND b.Datum >= @IN_VonDatum AND b.Datum <= @IN_BisDatum
-          AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0 AND (ISNULL(@IN_Kassierer, 0) = 0 OR b.KassiererNummer = @IN_Kassierer)
+          AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0 AND (ISNULL(@IN_Kassierer, 0) <= 0 OR b.KassiererNummer = @IN_Kassierer)
           AND v.VorgangsArt = '1' AND (@IN_ZahlungsArt = -1 OR b.ZahlungsArt = @IN_ZahlungsArt)
           AND (@IN_Art = 32 OR v.MWSt = CASE @IN_Art WHEN 7 THEN '1' WHEN 8 THEN '2' ELSE '0' END)
     ELSE IF @Zahlart >= 0 AND @IN_Art IN (2, 3, 4, 5, 39)
         SELECT COUNT(*) FROM Kassenzahlungen z JOIN KassenBelege b ON b.KassenNr = z.KassenNr AND b.BelegNr = z.BelegNr
         WHERE b.KassenNr >= @IN_KassenNr AND b.KassenNr <= @IN_BisKassenNr AND b.Datum >= @IN_VonDatum AND b.Datum <= @IN_BisDatum
-          AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0 AND (ISNULL(@IN_Kassierer, 0) = 0 OR b.KassiererNummer = @IN_Kassierer)
+          AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0 AND (ISNULL(@IN_Kassierer, 0) <= 0 OR b.KassiererNummer = @IN_Kassierer)
           AND z.ZahlungsArt = @Zahlart
     ELSE IF @Zahlart >= 0
         SELECT ISNULL(SUM(z.ZahlungsBetrag), 0) FROM Kassenzahlungen z JOIN KassenBelege b ON b.KassenNr = z.KassenNr AND b.BelegNr = z.BelegNr
         WHERE b.KassenNr >= @IN_KassenNr AND b.KassenNr <= @IN_BisKassenNr AND b.Datum >= @IN_VonDatum AND b.Datum <= @IN_BisDatum
-          AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0 AND (ISNULL(@IN_Kassierer, 0) = 0 OR b.KassiererNummer = @IN_Kassierer)
+          AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0 AND (ISNULL(@IN_Kassierer, 0) <= 0 OR b.KassiererNummer = @IN_Kassierer)
           AND z.ZahlungsArt = @Zahlart
     ELSE
         SELECT 0

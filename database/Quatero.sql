@@ -4968,3 +4968,73 @@ CREATE TABLE dbo.Auftrag_Pos_AufmassApp_Link (
     [LfdZaehler] int NOT NULL,
     PRIMARY KEY ([SenderID], [AuftragNr], [AppLfdZaehler]))
 GO
+
+-- Print engine (092_quateroDruckengine): printer trays per template and computer, export format
+-- files of a template, the stored fields and variables of a form type with their help texts, and
+-- the user variables of a template (FormStatus is the form number, FormNummer/VorlageNr the
+-- template number).
+IF OBJECT_ID(N'dbo.Auftrag_Formular_Druckerschacht_Neu') IS NULL
+CREATE TABLE [dbo].[Auftrag_Formular_Druckerschacht_Neu] (
+    [RechnerName] NVARCHAR(255) NOT NULL, [FormNummer] INT NOT NULL, [FormStatus] INT NOT NULL,
+    [VonExemplar] SMALLINT NOT NULL, [BisExemplar] SMALLINT NOT NULL, [VonSeite] INT NOT NULL, [BisSeite] INT NOT NULL,
+    [Drucker] NVARCHAR(255) NULL, [SchachtText] NVARCHAR(255) NULL, [SchachtNr] INT NULL,
+    [LetzteSeiteZuerst] BIT NULL DEFAULT (0), [BemerkungAufKopie] BIT NULL DEFAULT (0),
+    PRIMARY KEY ([RechnerName], [FormNummer], [FormStatus], [VonExemplar], [VonSeite]))
+GO
+IF OBJECT_ID(N'dbo.Auftrag_Formular_Export') IS NULL
+CREATE TABLE [dbo].[Auftrag_Formular_Export] (
+    [FormStatus] INT NOT NULL, [FormNummer] INT NOT NULL, [ExportTyp] INT NOT NULL, [Formatdatei] NVARCHAR(MAX) NULL,
+    PRIMARY KEY ([FormStatus], [FormNummer], [ExportTyp]))
+GO
+IF OBJECT_ID(N'dbo.Druck_Formulartypen_Felder') IS NULL
+CREATE TABLE [dbo].[Druck_Formulartypen_Felder] (
+    [FormTypID] INT NOT NULL, [Datenbereich] TINYINT NOT NULL, [FeldName] NVARCHAR(255) NOT NULL,
+    [DatenTyp] INT NULL, [DesignWert] NVARCHAR(MAX) NULL, [FürDateinameErzeugung] BIT NOT NULL DEFAULT (0),
+    PRIMARY KEY ([FormTypID], [Datenbereich], [FeldName]))
+GO
+IF OBJECT_ID(N'dbo.Druck_Formulartypen_VarFields_Hilfe') IS NULL
+CREATE TABLE [dbo].[Druck_Formulartypen_VarFields_Hilfe] (
+    [FormTypID] INT NOT NULL, [FeldName] NVARCHAR(255) NOT NULL, [Beschreibung] NVARCHAR(MAX) NULL,
+    PRIMARY KEY ([FormTypID], [FeldName]))
+GO
+IF OBJECT_ID(N'dbo.Druck_Formulartypen_VarUserDef') IS NULL
+CREATE TABLE [dbo].[Druck_Formulartypen_VarUserDef] (
+    [FormStatus] INT NOT NULL, [VorlageNr] INT NOT NULL, [VariablenName] VARCHAR(100) NOT NULL,
+    [Datentyp] INT NULL, [Wert] NVARCHAR(MAX) NULL)
+GO
+
+-- Print engine (092): the standard print texts (sets and their fields), the print table of a small
+-- order and its totals as the front end prepares them per program instance (ProgID) before it
+-- calls the engine, and the country names of the address block.
+IF OBJECT_ID(N'dbo.Auftrag_StandardTexte') IS NULL
+CREATE TABLE [dbo].[Auftrag_StandardTexte] ([ID] NVARCHAR(10) NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(255) NULL)
+GO
+IF OBJECT_ID(N'dbo.Auftrag_StandardTexte_Details') IS NULL
+CREATE TABLE [dbo].[Auftrag_StandardTexte_Details] ([Feldname] NVARCHAR(100) NOT NULL PRIMARY KEY, [Wert] NVARCHAR(MAX) NULL)
+GO
+IF OBJECT_ID(N'dbo.tmpRegieDrucktabelle') IS NULL
+CREATE TABLE [dbo].[tmpRegieDrucktabelle] (
+    [ProgID] NVARCHAR(20) NOT NULL, [VorgangNr] NVARCHAR(10) NOT NULL, [LfdNr] INT NOT NULL, [SortID] INT NULL,
+    [ControlString] NVARCHAR(50) NULL, [Zeilentyp] NVARCHAR(50) NULL, [Position] NVARCHAR(20) NULL,
+    [ArtikelNummer] NVARCHAR(50) NULL, [BestellNummer] NVARCHAR(50) NULL, [Bezeichnung] NVARCHAR(MAX) NULL,
+    [Bez1] NVARCHAR(MAX) NULL, [Bez2] NVARCHAR(MAX) NULL, [Bez3] NVARCHAR(MAX) NULL, [Bez4] NVARCHAR(MAX) NULL,
+    [Bez5] NVARCHAR(MAX) NULL, [Bez6] NVARCHAR(MAX) NULL, [Bez7] NVARCHAR(MAX) NULL, [Bez8] NVARCHAR(MAX) NULL, [Bez9] NVARCHAR(MAX) NULL,
+    [Menge] FLOAT NULL, [DruckMenge] NVARCHAR(50) NULL, [Einheit] NVARCHAR(20) NULL, [EP] FLOAT NULL, [GP] FLOAT NULL,
+    [DruckEP] NVARCHAR(50) NULL, [DruckGP] NVARCHAR(50) NULL, [InfoPreis] FLOAT NULL, [Listenpreis] FLOAT NULL,
+    [LohnGP] FLOAT NULL, [MaterialGP] FLOAT NULL, [LohnMinEinzel] FLOAT NULL, [LohnMinGesamt] FLOAT NULL,
+    [IsUnterPos] BIT NULL DEFAULT (0), [IsPaketPos] BIT NULL DEFAULT (0), [PosBemerkung] NVARCHAR(MAX) NULL,
+    [TextAusDatei] NVARCHAR(255) NULL, [BildAusdatei] NVARCHAR(255) NULL,
+    PRIMARY KEY ([ProgID], [VorgangNr], [LfdNr]))
+GO
+IF OBJECT_ID(N'dbo.TMPRegieDrucktabelle_Teilwerte') IS NULL
+CREATE TABLE [dbo].[TMPRegieDrucktabelle_Teilwerte] (
+    [ProgID] NVARCHAR(20) NOT NULL, [VorgangNr] NVARCHAR(10) NOT NULL, [Art] NVARCHAR(50) NOT NULL,
+    [DruckWert] NVARCHAR(100) NULL, [Wert] FLOAT NULL)
+GO
+IF OBJECT_ID(N'dbo.Länderbezeichnungen') IS NULL
+CREATE TABLE [dbo].[Länderbezeichnungen] ([LKZ] NVARCHAR(5) NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(100) NULL)
+GO
+-- The phone lines of the addresses as the print engine's address block reads them.
+CREATE VIEW AdressenTelefonview AS
+SELECT AdrGruppe, AdrNummer, ZeilenNr, Bezeichnung, Telefon, Typ FROM Telefon
+GO

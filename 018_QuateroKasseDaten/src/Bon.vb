@@ -175,7 +175,7 @@ Public Class Bon
         Try
             Dim strTest As String = "Kassenbeleg für den Einkauf bei " & vbCrLf
             Dim myfirma As Belletra.basis.Firmierung = Belletra.Basis.Variables.GlobalVar.getFirmierung
-            strTest &= myfirma.FirmenBez1 & ", " & vbCrLf
+            strTest &= myfirma.Name & ", " & vbCrLf
             strTest &= myfirma.Straße & ", " & vbCrLf
             strTest &= myfirma.PLZ & " " & myfirma.Ort & ". " & vbCrLf
             Dim dblNetto7 As Double = 0.0

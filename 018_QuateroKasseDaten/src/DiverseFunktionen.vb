@@ -7,7 +7,6 @@ Imports Belletra.POS.CashDrawer
 Imports Quatero.Basis.Datentypen
 Imports Quatero.Basis.Forms
 Imports Belletra.POS
-Imports Quatero.Basis
 Imports Belletra.Basis.Variables
 Imports Quatero.Basis.Registry
 Imports System.IO
@@ -348,9 +347,9 @@ Public Class DiverseFunktionen
         Dim Passwort As String = ""
         Try
             If Not UtilString.IsStringLeer(globalVorgaben.KasseschubladeFreigabePfad) Then
-                OpenCashDrawerViaPrinter(globalVorgaben.KasseschubladeFreigabePfad, Passwort, CashOpenReason.None)
+                OpenCashDrawerViaPrinter(globalVorgaben.KasseschubladeFreigabePfad, Passwort, CashOpenReason.Unknown)
             ElseIf Not UtilString.IsStringLeer(globalVorgaben.KasseÖffnenAufruf) Then
-                OpenCashDrawerViaBatch(globalVorgaben.KasseÖffnenAufruf, Passwort, CashOpenReason.None)
+                OpenCashDrawerViaBatch(globalVorgaben.KasseÖffnenAufruf, Passwort, CashOpenReason.Unknown)
             End If
 
             If Not UtilString.IsStringLeer(globalVorgaben.SchubladeAn) Then
@@ -358,7 +357,7 @@ Public Class DiverseFunktionen
                 If globalVorgaben.SchubladeAn = "POS" Then
                     DiverseFunktionen.POS_Datei_schreiben("SESAM OEFFNE DICH")
                 Else
-                    OpenCashDrawer(globalVorgaben.SchubladeAn.Replace(":", ""), Passwort, CashOpenReason.None)
+                    OpenCashDrawer(globalVorgaben.SchubladeAn.Replace(":", ""), Passwort, CashOpenReason.Unknown)
                 End If
             End If
         Catch ex As Exception
@@ -457,7 +456,7 @@ Public Class DiverseFunktionen
     Public Shared Sub AnzahlungRückgäng_Beleg(ByVal KassenNr As Integer, ByVal BelegNr As Integer)
         'Alle Anzahlungsgutscheine auf Erledigt setzen
         If KassenNr <> 0 AndAlso BelegNr <> 0 Then
-            Dim vorgänge = SqlConnector.GetData("Select ArtikelNummer From KassenVorgänge WHERE KassenNr=" & KassenNr & " And BelegNr=" & BelegNr & " And Vorgangsart='" & eVorgangsTypen.Anzahlung & "'")
+            Dim vorgänge = SqlConnector.GetData("Select ArtikelNummer From KassenVorgänge WHERE KassenNr=" & KassenNr & " And BelegNr=" & BelegNr & " And Vorgangsart='" & clsDaten_Vorgänge.eVorgangsArt.Anzahlung & "'")
 
             For Each row As DataRow In vorgänge.Rows
                 DiverseFunktionen.AnzahlungRückgäng(row("ArtikelNummer"), "Storno")
@@ -471,7 +470,7 @@ Public Class DiverseFunktionen
         'Erstellt in der Annahme, dass die Zuordnung der Lieferscheine zum Beleg/Vorgang funktioniert, was irgendwie nicht der Fall ist.
         '2017/05
         If KassenNr <> 0 AndAlso BelegNr <> 0 Then
-            Dim vorgänge = SqlConnector.GetData("Select ArtikelNummer From KassenVorgänge WHERE KassenNr=" & KassenNr & " AND BelegNr=" & BelegNr & " And Vorgangsart='" & eVorgangsTypen.Lieferschein & "'")
+            Dim vorgänge = SqlConnector.GetData("Select ArtikelNummer From KassenVorgänge WHERE KassenNr=" & KassenNr & " AND BelegNr=" & BelegNr & " And Vorgangsart='" & clsDaten_Vorgänge.eVorgangsArt.Lieferschein & "'")
 
             Dim LieferScheinNr As Integer = 0
             Dim LieferscheinVorgangNr As String = ""

@@ -271,8 +271,8 @@ Public Class Reservierungen
                 If RabattBereitsBerechnet = False AndAlso Not UtilDouble.NumLeer(KundenRabatt) Then
                     VkArtikelVorjeglicherKundenrabatt = VKArtikel
                     VKArtikelNoTax = VkSchool
-                    If Not UtilDouble.NumLeer(VKArtikel) Then VKArtikel = SetNachkomma(UtilDouble.NZ(VKArtikel * (1 - KundenRabatt / 100), 0))
-                    If Not UtilDouble.NumLeer(VkSchool) Then VkSchool = SetNachkomma(UtilDouble.NZ(VkSchool * (1 - KundenRabatt / 100), 0))
+                    If Not UtilDouble.NumLeer(VKArtikel) Then VKArtikel = UtilDouble.SetNachkomma(UtilDouble.NZ(VKArtikel * (1 - KundenRabatt / 100), 0), 2)
+                    If Not UtilDouble.NumLeer(VkSchool) Then VkSchool = UtilDouble.SetNachkomma(UtilDouble.NZ(VkSchool * (1 - KundenRabatt / 100), 0), 2)
                     VKRabattiert = 0
                 End If
 
@@ -381,9 +381,9 @@ Public Class Reservierungen
 
         'wenn der Kunde noch ein Schulbuch hat, dann kommt hier der $Betrag rein
         If GesamtBetragSchulbücher > 0 Then
-            Me.GesamtBetrag = SetNachkomma(GesamtBetragSchulbücher)
+            Me.GesamtBetrag = UtilDouble.SetNachkomma(GesamtBetragSchulbücher, 2)
         Else
-            Me.GesamtBetrag = SetNachkomma(Me.SummeDerReserviertenArtikelInVorgang(Me.ReservierungsNummer))
+            Me.GesamtBetrag = UtilDouble.SetNachkomma(Me.SummeDerReserviertenArtikelInVorgang(Me.ReservierungsNummer), 2)
         End If
 
         If Me.ISSchulBuchAnzahlung Then 'Der Vorgang soll aus einer Anzahlung bestehen
@@ -468,7 +468,7 @@ Public Class Reservierungen
     End Function
 
     Public Sub SchulBuchVorgangAufAbgeholt()
-        SqlConnector.RunSql("UPDATE Schulbuch_Kopf SET AbgeholtAm='" & DateToSQLFormat(Now) & "' WHERE Nummer='" & SqlText(Me.SchulbuchVorgang) & "'")
+        SqlConnector.RunSql("UPDATE Schulbuch_Kopf SET AbgeholtAm='" & UtilDate.DateToSQLFormat(Now) & "' WHERE Nummer='" & SqlText(Me.SchulbuchVorgang) & "'")
     End Sub
 
     ''' <summary>

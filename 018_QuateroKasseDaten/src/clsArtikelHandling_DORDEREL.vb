@@ -6,7 +6,6 @@ Imports Quatero.Basis.MVVM
 Imports BelleTra.Artikel.Allgemein
 Imports Quatero.Basis
 Imports Belletra.Basis.CodeEngine
-Imports Quatero.Basis.Datentypen
 Imports Belletra.Basis.MVVM
 Imports LiBraSBiblio.modArtikel
 Imports LiBraSBiblio.modString
@@ -196,7 +195,7 @@ Public Class clsArtikelHandling_DORDEREL
             Dim ArtikelIdent As Integer
 
             ' Opens the search with an empty search term. Returns False when no article is chosen.
-            ArtikelIdent = ArtikelBase.SuchenIdent("", EingrenzungSuche.Nein, True, False, True)
+            ArtikelIdent = ArtikelBase.SuchenIdent("", EingrenzungSuche.Keine, True, False, True)
             If Not UtilInt.NumLeer(ArtikelIdent) Then
                 Dim objArtikel As ArtikelBase = New ArtikelBase
                 objArtikel = ArtikelBase.getArtikelObject(ArtikelIdent)
@@ -219,10 +218,10 @@ Public Class clsArtikelHandling_DORDEREL
             objArtikel = ArtikelBase.getArtikelObject(ArtikelID)
             ' Returns False when no article is found for ArtikelID or its ident is empty.
             If objArtikel IsNot Nothing AndAlso Not UtilInt.NumLeer(objArtikel.ArtikelIdent) Then
-                Dim keyTyp As WhichKeyType = LiBraSBiblio.modArtikel.WhichKey(Suchbegriff, False)
+                Dim keyTyp As LiBraSBiblio.WhichKeyType = LiBraSBiblio.modArtikel.WhichKey(Suchbegriff, False)
                 ' For an ISSN search term, a positive price from getISSN_VK replaces the article
                 ' VK before the fields are filled. Zero or less keeps the stored VK.
-                If keyTyp <> WhichKeyType.IssnNummer Then
+                If keyTyp <> LiBraSBiblio.WhichKeyType.eIsISSN Then
                 Else
                     Dim dblIssn_VK As Double = getISSN_VK(Suchbegriff)
                     If dblIssn_VK > 0 Then
@@ -270,7 +269,7 @@ Public Class clsArtikelHandling_DORDEREL
     Public Function SucheStarten() As Boolean
         Try
             ' Results come in pages of 50. WeiterSuchen and ZurückSuchen move between these pages.
-            BelleTraArtikelResult = ArtikelSucheKasse.Suchen(Suchbegriff, 50, EingrenzungSuche.Nein, VollTextSuche)
+            BelleTraArtikelResult = ArtikelSucheKasse.Suchen(Suchbegriff, 50, EingrenzungSuche.Keine, VollTextSuche)
             If BelleTraArtikelResult.ArtikelCount > 0 Then
                 ArtikelSucheFüllen()
                 Return True
@@ -309,7 +308,7 @@ Public Class clsArtikelHandling_DORDEREL
     Function SucheEinenArtikel() As Boolean
         Try
             ' ArtikelID is overwritten by the search result before the article is reloaded.
-            ArtikelID = ArtikelBase.SuchenIdent(Suchbegriff, EingrenzungSuche.Nein, False, VollTextSuche, True)
+            ArtikelID = ArtikelBase.SuchenIdent(Suchbegriff, EingrenzungSuche.Keine, False, VollTextSuche, True)
             Return Nachlesen()
         Catch ex As Exception
             MsgBox(ex.ToString)

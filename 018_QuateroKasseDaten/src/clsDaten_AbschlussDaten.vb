@@ -6,7 +6,6 @@ Imports Quatero.Basis.App
 Imports Quatero.Basis.Datentypen
 Imports Quatero.Basis.WPF
 Imports Belletra.POS
-Imports Quatero.Basis
 Imports Belletra.Basis.Variables
 
 ''' <summary>
@@ -263,7 +262,7 @@ Public Class clsDaten_AbschlussDaten
         Dim strPDFPfad As String
 
         ' DatenPfad is joined without a separator, so it has to end in one.
-        strPDFPfad = ProgPfad.DatenPfad & "Kasse\Abschluss"
+        strPDFPfad = App.ProgPfad.DatenPfad & "Kasse\Abschluss"
         Debug.Print(strPDFPfad)
         If System.IO.Directory.Exists(strPDFPfad) = False Then System.IO.Directory.CreateDirectory(strPDFPfad)
 
@@ -300,32 +299,32 @@ Public Class clsDaten_AbschlussDaten
         Try
 
             'Kassenabschluss
-            frmAusdrucke = New FormAusdrucke(Vorgaben.Vorgabewerte.SqlConnector.ConnectionString, False)
+            frmAusdrucke = New FormAusdrucke(Vorgabewerte.SqlConnector.ConnectionString, False)
 
-            frmAusdrucke.LokalerPfad = ProgPfad.LokalerPfad
-            frmAusdrucke.Datenpfad = ProgPfad.DatenPfad
+            frmAusdrucke.LokalerPfad = App.ProgPfad.LokalerPfad
+            frmAusdrucke.Datenpfad = App.ProgPfad.DatenPfad
 
-            If VorgabenVerwalten.globalVorgaben.ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "AbschlussDrucken: Lpfad01: " & frmAusdrucke.LokalerPfad, ProgLog.Wichtigkeit.Info)
-            If VorgabenVerwalten.globalVorgaben.ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "AbschlussDrucken: Dpfad01: " & frmAusdrucke.Datenpfad, ProgLog.Wichtigkeit.Info)
+            If VorgabenVerwalten.globalVorgaben.ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "AbschlussDrucken: Lpfad01: " & frmAusdrucke.LokalerPfad, ProgLog.Wichtigkeit.unkritisch)
+            If VorgabenVerwalten.globalVorgaben.ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "AbschlussDrucken: Dpfad01: " & frmAusdrucke.Datenpfad, ProgLog.Wichtigkeit.unkritisch)
 
 
             clsAbschluss = New clsKassenAbschlussDruck(AbschlussNr, KassenNr, "", VorgabenVerwalten.globalVorgaben.Abschluss_ZweiteSeiteDrucken)
             clsAbschluss.Druckername = GlobalVar.KassenAbschlussDrucker
 
-            If VorgabenVerwalten.globalVorgaben.ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Kasse: " & KassenNr.ToString, ProgLog.Wichtigkeit.Info)
-            If VorgabenVerwalten.globalVorgaben.ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "AbschlussNr: " & AbschlussNr.ToString, ProgLog.Wichtigkeit.Info)
+            If VorgabenVerwalten.globalVorgaben.ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Kasse: " & KassenNr.ToString, ProgLog.Wichtigkeit.unkritisch)
+            If VorgabenVerwalten.globalVorgaben.ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "AbschlussNr: " & AbschlussNr.ToString, ProgLog.Wichtigkeit.unkritisch)
 
             ' The second-page path is passed as a literal, so its value is discarded here.
             frmAusdrucke.PDFExportAutoSave(clsAbschluss, GetAbschlussPDFDateiName(AbschlussNr, "", True))
 
 
             'Neue Parameter
-            frmAusdrucke = New FormAusdrucke(Vorgaben.Vorgabewerte.SqlConnector.ConnectionString, False)
+            frmAusdrucke = New FormAusdrucke(Vorgabewerte.SqlConnector.ConnectionString, False)
 
-            frmAusdrucke.LokalerPfad = ProgPfad.LokalerPfad
-            frmAusdrucke.Datenpfad = ProgPfad.DatenPfad
+            frmAusdrucke.LokalerPfad = App.ProgPfad.LokalerPfad
+            frmAusdrucke.Datenpfad = App.ProgPfad.DatenPfad
 
-            If VorgabenVerwalten.globalVorgaben.ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "NachExport:", ProgLog.Wichtigkeit.Info)
+            If VorgabenVerwalten.globalVorgaben.ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "NachExport:", ProgLog.Wichtigkeit.unkritisch)
             ' Registers with Is_Dalberel_Kasse only get the PDF; nothing is previewed or printed.
             If Not VorgabenVerwalten.globalVorgaben.Is_Dalberel_Kasse Then
                 If VorschauWurdeGeklickt Then
@@ -335,7 +334,7 @@ Public Class clsDaten_AbschlussDaten
                     frmAusdrucke.Print(clsAbschluss)
                     VorschauWurdeGeklickt = False
                 End If
-                If VorgabenVerwalten.globalVorgaben.ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "NachDruck", ProgLog.Wichtigkeit.Info)
+                If VorgabenVerwalten.globalVorgaben.ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "NachDruck", ProgLog.Wichtigkeit.unkritisch)
             End If
             Return True
         Catch ex As Exception
@@ -354,9 +353,9 @@ Public Class clsDaten_AbschlussDaten
 
             'Kassenabschluss
             frmAusdrucke = New FormAusdrucke()
-            frmAusdrucke.ConnectString = Vorgaben.Vorgabewerte.SqlConnector.ConnectionString
-            frmAusdrucke.LokalerPfad = ProgPfad.LokalerPfad
-            frmAusdrucke.Datenpfad = ProgPfad.DatenPfad
+            frmAusdrucke.ConnectString = Vorgabewerte.SqlConnector.ConnectionString
+            frmAusdrucke.LokalerPfad = App.ProgPfad.LokalerPfad
+            frmAusdrucke.Datenpfad = App.ProgPfad.DatenPfad
 
             ' An empty BisKassenNr narrows the range to KassenNr alone and stays set on the
             ' property afterwards.
@@ -405,7 +404,7 @@ Public Class clsDaten_AbschlussDaten
             clsAbschluss.KassenNr = KassenNr
             clsAbschluss.Von_Datum = VonDatum
             clsAbschluss.Bis_Datum = BisDatum
-            clsAbschluss.ZahlungsArt = Vorgaben.Vorgabewerte.eZahlungsArten.Alle
+            clsAbschluss.ZahlungsArt = Vorgabewerte.eZahlungsArten.Alle
             clsKasse = New clsDaten_Kassen(KassenNr)
             clsKasse.Get_Kasse()
             ' Throws when the register has no row; the catch turns that into 0.
@@ -431,7 +430,7 @@ Public Class clsDaten_AbschlussDaten
         clsAbschluss.KassenNr = KassenNr
         clsAbschluss.Von_Datum = VonDatum
         clsAbschluss.Bis_Datum = BisDatum
-        clsAbschluss.ZahlungsArt = Vorgaben.Vorgabewerte.eZahlungsArten.Alle
+        clsAbschluss.ZahlungsArt = Vorgabewerte.eZahlungsArten.Alle
         Rows(0).Telecash_Soll = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Telecash_Soll)
         Rows(0).Telecash_Anz = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Telecash_Anzahl)
         Rows(0).Kreditkarten_Soll = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.KreditKarten_Soll)
@@ -446,28 +445,28 @@ Public Class clsDaten_AbschlussDaten
 
         If VorgabenVerwalten.globalVorgaben.ElektronischeUmsätzeNachMWST Then
             ' Wenn Geldumsatz vorhanden, mit MWST aufblocken
-            clsAbschluss.ZahlungsArt = Vorgaben.Vorgabewerte.eZahlungsArten.EC
+            clsAbschluss.ZahlungsArt = Vorgabewerte.eZahlungsArten.EC
             Rows(0).Telecash_Voll = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Artikel)
             Rows(0).Telecash_Halb = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Bücher)
             Rows(0).Telecash_Null = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.OhneMwst)
             Rows(0).Telecash_Rechnungen = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Rechnungen)
             Rows(0).Telecash_Gutscheine = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Gutschein)
             Rows(0).Telecash_Gutschriften = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Gutschrift)
-            clsAbschluss.ZahlungsArt = Vorgaben.Vorgabewerte.eZahlungsArten.Kreditkarte
+            clsAbschluss.ZahlungsArt = Vorgabewerte.eZahlungsArten.Kreditkarte
             Rows(0).Kredit_Voll = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Artikel)
             Rows(0).Kredit_Halb = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Bücher)
             Rows(0).Kredit_Null = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.OhneMwst)
             Rows(0).Kredit_Rechnungen = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Rechnungen)
             Rows(0).Kredit_Gutscheine = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Gutschein)
             Rows(0).Kredit_Gutschriften = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Gutschrift)
-            clsAbschluss.ZahlungsArt = Vorgaben.Vorgabewerte.eZahlungsArten.Maestro
+            clsAbschluss.ZahlungsArt = Vorgabewerte.eZahlungsArten.Maestro
             Rows(0).Maestro_Voll = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Artikel)
             Rows(0).Maestro_Halb = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Bücher)
             Rows(0).Maestro_Null = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.OhneMwst)
             Rows(0).Maestro_Rechnungen = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Rechnungen)
             Rows(0).Maestro_Gutscheine = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Gutschein)
             Rows(0).Maestro_Gutschriften = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Gutschrift)
-            clsAbschluss.ZahlungsArt = Vorgaben.Vorgabewerte.eZahlungsArten.Bar
+            clsAbschluss.ZahlungsArt = Vorgabewerte.eZahlungsArten.Bar
             Rows(0).Bar_Voll = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Artikel)
             Rows(0).Bar_Halb = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Bücher)
             Rows(0).Bar_Null = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.OhneMwst)
@@ -475,7 +474,7 @@ Public Class clsDaten_AbschlussDaten
             Rows(0).Bar_Gutscheine = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Gutschein)
             Rows(0).Bar_Gutschriften = clsAbschluss.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Gutschrift)
         End If
-        clsAbschluss.ZahlungsArt = Vorgaben.Vorgabewerte.eZahlungsArten.Alle
+        clsAbschluss.ZahlungsArt = Vorgabewerte.eZahlungsArten.Alle
     End Sub
 
     ''' <summary>

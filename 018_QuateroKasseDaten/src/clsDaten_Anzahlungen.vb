@@ -436,7 +436,7 @@ Public Class clsDaten_Anzahlungen
                 AnzahlungAufErledigtNachReservierungsnummer()
                 Return True
             Else
-                EvrovanMsgBox.Show("Die Anzahlung ist bereits abgeschlossen - Stornierung nicht möglich", EvrovanMsgBoxStyle.OKOnly)
+                EvrovanMsgBox.Show("Die Anzahlung ist bereits abgeschlossen - Stornierung nicht möglich", EvrovanMsgBoxStyle.ButtonOKOnly)
                 Return False
             End If
 

@@ -1,4 +1,3 @@
-Imports LiBraSBiblio
 Imports Quatero.Basis.Datenbank.GoBD_Tools
 Imports Quatero.Basis.Datenbank.GoBD_Tools.GoBD_Strukt
 Imports Quatero.Basis
@@ -44,7 +43,7 @@ Public Class clsDaten_Belege
     ''' Many methods declare a local adapter with this same name, which hides this field inside
     ''' those methods.
     ''' </summary>
-    Public objBelegeTableAdapter As Quatero.Kasse.Daten.KassenBelegeTableAdapters.KassenBelegeTableAdapter
+    Public objBelegeTableAdapter As KassenBelegeTableAdapters.KassenBelegeTableAdapter
 
     Public Event CollectionChanged As Specialized.NotifyCollectionChangedEventHandler
 
@@ -70,7 +69,7 @@ Public Class clsDaten_Belege
             Rows(0).Speichern()
         End If
         GOBD_Daten_Schreiben(BelegNr, True)
-        Dim objBelegeTableAdapter As New Quatero.Kasse.Daten.KassenBelegeTableAdapters.KassenBelegeTableAdapter
+        Dim objBelegeTableAdapter As New KassenBelegeTableAdapters.KassenBelegeTableAdapter
         objBelegeTableAdapter.Einparken(BelegNr, KassenNr)
         Get_Beleg()
     End Sub
@@ -79,7 +78,7 @@ Public Class clsDaten_Belege
     ''' Returns True only if the receipt was parked; in that case the flag is cleared and saved.
     ''' </summary>
     Public Function Ausparken() As Boolean
-        Dim objBelegeTableAdapter As New Quatero.Kasse.Daten.KassenBelegeTableAdapters.KassenBelegeTableAdapter
+        Dim objBelegeTableAdapter As New KassenBelegeTableAdapters.KassenBelegeTableAdapter
         Me.Get_Beleg()
         If Me.Rows(0).Geparkt = True Then
             Me.Rows(0).Geparkt = False
@@ -95,7 +94,7 @@ Public Class clsDaten_Belege
     ''' </summary>
     Public Function GetAktuelleBelegNummer() As Integer
         Dim BelegeDT As New KassenBelege.KassenBelegeDataTable
-        Dim objBelegeTableAdapter As New Quatero.Kasse.Daten.KassenBelegeTableAdapters.KassenBelegeTableAdapter
+        Dim objBelegeTableAdapter As New KassenBelegeTableAdapters.KassenBelegeTableAdapter
         BelegNr = UtilInt.NZ(objBelegeTableAdapter.Get_AktBelegNr(KassenNr))
         Get_Beleg()
         Return BelegNr
@@ -109,7 +108,7 @@ Public Class clsDaten_Belege
     ''' </summary>
     Public Function Kopieren(AufKasse As Integer, Optional ZahlArtWechsel As ZahlartWechsel = Nothing)
 
-        Dim objBelegeTableAdapter As New Quatero.Kasse.Daten.KassenBelegeTableAdapters.KassenBelegeTableAdapter
+        Dim objBelegeTableAdapter As New KassenBelegeTableAdapters.KassenBelegeTableAdapter
         Dim objNeuerBelegTableAdapter As New KassenBelege.KassenBelegeDataTable
         Try
 
@@ -216,7 +215,7 @@ Public Class clsDaten_Belege
             Dim blnCheckZahlungen As Boolean = True
 
             Dim BelegeDT As KassenBelege.KassenBelegeDataTable
-            Dim BelegeTA As New Quatero.Kasse.Daten.KassenBelegeTableAdapters.KassenBelegeTableAdapter
+            Dim BelegeTA As New KassenBelegeTableAdapters.KassenBelegeTableAdapter
             Dim BelegeOB As New KassenBelege.KassenBelegeDataTable
             BelegeDT = BelegeTA.GetDataBy_KassenNrUndDatum(VonKasse, BisKasse, VonDatum, BisDatum)
 
@@ -242,7 +241,7 @@ Public Class clsDaten_Belege
                         If UtilString.IsStringLeer(beleg.DSGVO_Daten) Then
                             strRes = "Kasse:" & beleg.KassenNr.ToString & ";BelegNr:" & beleg.BelegNr.ToString & " => Prüffeld ist leer"
                             EvrovanWpfMsgBox.Show(Nothing, Nothing, strRes, "Mögliche Belegmanipulation gefunden", "OK", Nothing)
-                            Basis.ProgLog.Anlegen(EvrovanModul.Kasse, strRes, Wichtigkeit.hoch)
+                            Basis.ProgLog.Anlegen(EvrovanModul.Kasse, strRes, Wichtigkeit.sehr_kritisch)
                             blnAllOkay = False
                         Else
                             CryptStruSetzen(CryptStruA, beleg)
@@ -253,7 +252,7 @@ Public Class clsDaten_Belege
                             If UtilString.IsStringLeer(strRes) = False Then
                                 strRes = "Kasse:" & beleg.KassenNr.ToString & ";BelegNr:" & beleg.BelegNr.ToString & "; Mögliche Manipulation gefunden: " & strRes
                                 EvrovanWpfMsgBox.Show(Nothing, Nothing, strRes, "Mögliche Belegmanipulation gefunden", "OK", Nothing)
-                                Basis.ProgLog.Anlegen(EvrovanModul.Kasse, strRes, Wichtigkeit.hoch)
+                                Basis.ProgLog.Anlegen(EvrovanModul.Kasse, strRes, Wichtigkeit.sehr_kritisch)
                                 blnAllOkay = False
                             End If
 
@@ -330,7 +329,7 @@ Public Class clsDaten_Belege
     ''' is left on the last receipt's numbers. Afterwards the receipts without a checksum are read
     ''' again for hKasse, and any left over give an error message and False.
     ''' </summary>
-    Private Function GoBD_BelegMitPrüfsummeVersehen(hKasse As Integer, dt As DataTable, m_objBelegeTabAdapter As Quatero.Kasse.Daten.KassenBelegeTableAdapters.KassenBelegeTableAdapter) As Boolean
+    Private Function GoBD_BelegMitPrüfsummeVersehen(hKasse As Integer, dt As DataTable, m_objBelegeTabAdapter As KassenBelegeTableAdapters.KassenBelegeTableAdapter) As Boolean
         Debug.Print("Start:" & Now.ToLongTimeString)
         Try
             Dim blnReturn As Boolean = True
@@ -386,7 +385,7 @@ Public Class clsDaten_Belege
     Public Function GoBD_Reorg_Fix()
 
         Dim blnSuccess As Object = False
-        Dim objBelegeTabAdapter As New Quatero.Kasse.Daten.KassenBelegeTableAdapters.KassenBelegeTableAdapter
+        Dim objBelegeTabAdapter As New KassenBelegeTableAdapters.KassenBelegeTableAdapter
         Try
 
             If Not globalVorgaben.GoBD_Daten_Reorg_Fix_Wurde_gestartet Then
@@ -415,7 +414,7 @@ Public Class clsDaten_Belege
     ''' number to the query.
     ''' </summary>
     Public Function GoBD_Reorg() As Boolean
-        Dim objBelegeTabAdapter As New Quatero.Kasse.Daten.KassenBelegeTableAdapters.KassenBelegeTableAdapter
+        Dim objBelegeTabAdapter As New KassenBelegeTableAdapters.KassenBelegeTableAdapter
         Try
             Dim blnReorgOkay As Boolean = True
             Dim blnSuccess As Boolean = True
@@ -463,7 +462,7 @@ Public Class clsDaten_Belege
                 BelegNr = hBelegNr
             End If
             Dim dt As DataTable
-            Dim objBelegeTabAdapter As New Quatero.Kasse.Daten.KassenBelegeTableAdapters.KassenBelegeTableAdapter
+            Dim objBelegeTabAdapter As New KassenBelegeTableAdapters.KassenBelegeTableAdapter
             Dim objCryptDaten As New clsDaten_Vorgänge
             Dim objMonyDaten As New clsDaten_Zahlungen
             If BelegNr > 0 And KassenNr > 0 Then
@@ -489,7 +488,7 @@ Public Class clsDaten_Belege
                                             evrovanResponeTransaction = KassenSichV.getClient().UpdateTransaction(beleg.KassenNr, beleg.BelegNr, beleg.TransactionGuid, globalVorgaben.KassenSichV_TssID, Belletra.POS.FiskalyConnector.FiskalyClient.ActionType.finished)
                                         End If
                                     Catch ex As Exception
-                                        Belletra.Basis.Logging.Alert(Belletra.Basis.Logging.LibrasModul.KassenSichV, $"Unbekannter Fehler beim Update der Transaktion mit der TransaktionsID {beleg.TransactionGuid}", ex)
+                                        Belletra.Basis.Logging.Alert(Belletra.Basis.Logging.LibrasModul.POS, $"Unbekannter Fehler beim Update der Transaktion mit der TransaktionsID {beleg.TransactionGuid}", ex)
                                     End Try
                                     ' The failure counter is shared by all TSE calls in this
                                     ' class. It is reset on any success, and a push notice is
@@ -537,18 +536,18 @@ Public Class clsDaten_Belege
     ''' </summary>
     Public Function Storno(Bemerkung As String, AusTabelleLoeschen As Boolean, LagerBuchen As Boolean, BelegDrucken As Boolean, Optional BelegWirdGewandelt As Boolean = False, Optional NurRückgabe As Boolean = False, Optional KassenSichVUpdate As Boolean = False) As Boolean
 
-        Dim objBelegeTableAdapter As New Quatero.Kasse.Daten.KassenBelegeTableAdapters.KassenBelegeTableAdapter
+        Dim objBelegeTableAdapter As New KassenBelegeTableAdapters.KassenBelegeTableAdapter
         Dim objNeuerBelegTableAdapter As New KassenBelege.KassenBelegeDataTable
-        Dim objKassenTA As New Quatero.Kasse.Daten.KassenTableAdapters.KassenTableAdapter
+        Dim objKassenTA As New KassenTableAdapters.KassenTableAdapter
         Try
 
             Dim intOriginalNr As Integer = BelegNr
 
             If AusTabelleLoeschen Then
                 objBelegeTableAdapter.DeleteBeleg(KassenNr, BelegNr)
-                Dim objVorgangsTableAdapter As New Quatero.Kasse.Daten.KassenVorgängeTableAdapters.KassenVorgängeTableAdapter
+                Dim objVorgangsTableAdapter As New KassenVorgängeTableAdapters.KassenVorgängeTableAdapter
                 objVorgangsTableAdapter.DeleteAllePositionen(KassenNr, BelegNr)
-                Dim objMonyTableAdapter As New Quatero.Kasse.Daten.KassenZahlungenTableAdapters.KassenzahlungenTableAdapter
+                Dim objMonyTableAdapter As New KassenZahlungenTableAdapters.KassenzahlungenTableAdapter
                 objMonyTableAdapter.DeleteAlleZahlungen(KassenNr, BelegNr)
             Else
                 Me.Get_Beleg()
@@ -629,14 +628,14 @@ Public Class clsDaten_Belege
                                 Belletra.Basis.clsPushNotification.showPushInfo("Achtung: Aktuell hat LiBraS 10x in Folge keine Verbindung zur TSE (Technische Sicherheitseinrichtung)." & vbNewLine & vbNewLine &
                                                                             "Bitte Internetverbindung oder den Systemstatus auf status.fiskaly.com prüfen." & vbNewLine & vbNewLine & "LiBraS protokolliert den aktuellen Status, so dass Ihre Kassendaten sicher gespeichert sind.", 10)
                             End If
-                            Belletra.Basis.Logging.Anlegen("TSE - Keine TransaktionsID für Beleg " & BelegNr & " erhalten - KEIN INTERNET ODER TSE OFFLINE", Belletra.Basis.Logging.LibrasModul.KassenSichV, Belletra.Basis.Logging.Wichtigkeit.hoch, Belletra.Basis.Logging.LogEintragDebugLevel.Normal)
+                            Belletra.Basis.Logging.Anlegen("TSE - Keine TransaktionsID für Beleg " & BelegNr & " erhalten - KEIN INTERNET ODER TSE OFFLINE", Belletra.Basis.Logging.LibrasModul.POS, Belletra.Basis.Logging.Wichtigkeit.Warnung, Belletra.Basis.Logging.LogEintragDebugLevel.Normal)
                         Else
                             globalVorgaben.KassenSichV_ErrorCounter += 1
                             If globalVorgaben.KassenSichV_ErrorCounter Mod 20 = 0 Then
                                 Belletra.Basis.clsPushNotification.showPushInfo("Achtung: Aktuell hat LiBraS 10x in Folge keine Verbindung zur TSE (Technische Sicherheitseinrichtung)." & vbNewLine & vbNewLine &
                                                                             "Bitte Internetverbindung oder den Systemstatus auf status.fiskaly.com prüfen." & vbNewLine & vbNewLine & "LiBraS protokolliert den aktuellen Status, so dass Ihre Kassendaten sicher gespeichert sind.", 10)
                             End If
-                            Belletra.Basis.Logging.Anlegen("TSE - KEIN INTERNET ODER TSE OFFLINE - TransaktionsID " & rowNeu.TransactionGuid, Belletra.Basis.Logging.LibrasModul.KassenSichV, Belletra.Basis.Logging.Wichtigkeit.hoch, Belletra.Basis.Logging.LogEintragDebugLevel.Normal)
+                            Belletra.Basis.Logging.Anlegen("TSE - KEIN INTERNET ODER TSE OFFLINE - TransaktionsID " & rowNeu.TransactionGuid, Belletra.Basis.Logging.LibrasModul.POS, Belletra.Basis.Logging.Wichtigkeit.Warnung, Belletra.Basis.Logging.LogEintragDebugLevel.Normal)
                             rowNeu.TransactionGuid = ""
                         End If
                     End If
@@ -711,7 +710,7 @@ Public Class clsDaten_Belege
                 Else
                 End If
                 'aus Tabelle Kassenbelege
-                Dim objBelegeTableAdapter As New Quatero.Kasse.Daten.KassenBelegeTableAdapters.KassenBelegeTableAdapter
+                Dim objBelegeTableAdapter As New KassenBelegeTableAdapters.KassenBelegeTableAdapter
 
                 If globalVorgaben.KassenSichV_Aktiv Then
                     Dim belege As KassenBelege.KassenBelegeDataTable = objBelegeTableAdapter.GetData_Beleg(KassenNr, BelegNr)
@@ -720,7 +719,7 @@ Public Class clsDaten_Belege
                         For Each row As KassenBelege.KassenBelegeRow In belege
                             If row.TransactionGuid <> "" Then
                                 Dim evrovanResponeTransaction As Belletra.POS.FiskalyConnector.Datenklassen.FiskalyTransaction = Nothing
-                                evrovanResponeTransaction = KassenSichV.getClient().UpdateTransaction(KassenNr, BelegNr, row.TransactionGuid, globalVorgaben.KassenSichV_TssID, Belletra.POS.FiskalyConnector.FiskalyClient.ActionType.quittung_ausstehend)
+                                evrovanResponeTransaction = KassenSichV.getClient().UpdateTransaction(KassenNr, BelegNr, row.TransactionGuid, globalVorgaben.KassenSichV_TssID, Belletra.POS.FiskalyConnector.FiskalyClient.ActionType.active)
 
                                 If evrovanResponeTransaction Is Nothing Then
                                     globalVorgaben.KassenSichV_ErrorCounter += 1
@@ -738,12 +737,12 @@ Public Class clsDaten_Belege
                 End If
 
                 objBelegeTableAdapter.DeleteBeleg(KassenNr, BelegNr)
-                Dim objVorgangsTableAdapter As New Quatero.Kasse.Daten.KassenVorgängeTableAdapters.KassenVorgängeTableAdapter
+                Dim objVorgangsTableAdapter As New KassenVorgängeTableAdapters.KassenVorgängeTableAdapter
                 objVorgangsTableAdapter.DeleteAllePositionen(KassenNr, BelegNr)
-                Dim objMonyTableAdapter As New Quatero.Kasse.Daten.KassenZahlungenTableAdapters.KassenzahlungenTableAdapter
+                Dim objMonyTableAdapter As New KassenZahlungenTableAdapters.KassenzahlungenTableAdapter
                 objMonyTableAdapter.DeleteAlleZahlungen(KassenNr, BelegNr)
                 Basis.ProgLog.Anlegen(EvrovanModul.Kasse, "Position. SofortStorno ausgelöst:" & KassenNr.ToString & "," & BelegNr.ToString & ", Summe=" & dblSumme,
-                                                Wichtigkeit.hoch)
+                                                Wichtigkeit.sehr_kritisch)
             Else
                 ' Storno runs on a separate instance, so its change of BelegNr to the
                 ' counter-receipt does not reach this one before the final reload.
@@ -751,7 +750,7 @@ Public Class clsDaten_Belege
                 Dim objVorgangsKopie As New clsDaten_Vorgänge(KassenNr, BelegNr)
                 dblSumme = objVorgangsKopie.Get_BelegSumme()
                 objVorgang.Storno("Storno (Beleg schon vergeben)", False, False, False, BelegWirdGewandelt, False, True)
-                Basis.ProgLog.Anlegen(EvrovanModul.Kasse, "Position. SofortStorno ausgelöst (höhere BelegNr gefunden):" & KassenNr.ToString & "," & BelegNr.ToString & ", Summe=" & dblSumme, Wichtigkeit.hoch)
+                Basis.ProgLog.Anlegen(EvrovanModul.Kasse, "Position. SofortStorno ausgelöst (höhere BelegNr gefunden):" & KassenNr.ToString & "," & BelegNr.ToString & ", Summe=" & dblSumme, Wichtigkeit.sehr_kritisch)
             End If
         Catch ex As Exception
             MsgBox(ex.ToString)
@@ -801,7 +800,7 @@ Public Class clsDaten_Belege
 
     Private Sub TableAdapterSetzen_Belege()
         If objBelegeTableAdapter Is Nothing Then
-            objBelegeTableAdapter = New Quatero.Kasse.Daten.KassenBelegeTableAdapters.KassenBelegeTableAdapter
+            objBelegeTableAdapter = New KassenBelegeTableAdapters.KassenBelegeTableAdapter
         End If
     End Sub
 
@@ -923,13 +922,13 @@ Public Class clsDaten_Belege
 
     Private Sub Abschluss_Gebucht_Setzen(VonDatum As DateTime, BisDatum As DateTime)
         ProgLog.Anlegen(EvrovanModul.Kasse, "Abschluss_Gebucht_Setzen ausgelöst")
-        Dim objBelegeTableAdapter As New Quatero.Kasse.Daten.KassenBelegeTableAdapters.KassenBelegeTableAdapter
+        Dim objBelegeTableAdapter As New KassenBelegeTableAdapters.KassenBelegeTableAdapter
         objBelegeTableAdapter.Abschluss_Gebucht_Setzen(KassenNr,
                                                       VonDatum,
                                                       BisDatum)
     End Sub
     Private Sub Abschluss_ID_Setzen(VonDatum As DateTime, BisDatum As DateTime, AbschlussID As Integer)
-        Dim objBelegeTableAdapter As New Quatero.Kasse.Daten.KassenBelegeTableAdapters.KassenBelegeTableAdapter
+        Dim objBelegeTableAdapter As New KassenBelegeTableAdapters.KassenBelegeTableAdapter
         objBelegeTableAdapter.AbschlussID_Setzen(AbschlussID, KassenNr,
                                                       VonDatum,
                                                       BisDatum)
@@ -995,7 +994,7 @@ Public Class clsDaten_Belege
         Try
             Dim objneuerbeleg As KassenBelege.KassenBelegeRow
             Dim objNeuerBelegTableAdapter As New KassenBelege.KassenBelegeDataTable
-            Dim objBelegeTableAdapter As New Quatero.Kasse.Daten.KassenBelegeTableAdapters.KassenBelegeTableAdapter
+            Dim objBelegeTableAdapter As New KassenBelegeTableAdapters.KassenBelegeTableAdapter
             BelegNr = Nothing
             Dim WaitCounter As Integer = 0
             ' Busy-waits while another till holds the number lock. Every 100000 checks the user is
@@ -1046,7 +1045,7 @@ Public Class clsDaten_Belege
                 End If
 
                 If globalVorgaben.KassenSichV_Aktiv Then
-                    Dim objKasssenSicherungsTableAdapter As New Quatero.Kasse.Daten.KassenTableAdapters.KassenTableAdapter
+                    Dim objKasssenSicherungsTableAdapter As New KassenTableAdapters.KassenTableAdapter
                     Dim kassenDataTable As Kassen.KassenDataTable = objKasssenSicherungsTableAdapter.GetDataBy_KassenNr(KassenNr)
                     Dim addedKasse As Kassen.KassenRow = Nothing
                     If kassenDataTable IsNot Nothing AndAlso kassenDataTable.Rows IsNot Nothing AndAlso kassenDataTable.Rows.Count = 1 Then
@@ -1100,9 +1099,9 @@ Public Class clsDaten_Belege
                             Else
                                 .TransactionGuid = Guid.NewGuid.ToString
                                 If KassenSichV.CreateNotInternetEntry(KassenNr, BelegNr, .TransactionGuid, .Datum) = True Then
-                                    Belletra.Basis.Logging.Anlegen("TSE - Keine TransaktionsID für Beleg " & BelegNr & " erhalten - KEIN INTERNET ODER TSE OFFLINE", Belletra.Basis.Logging.LibrasModul.KassenSichV, Belletra.Basis.Logging.Wichtigkeit.hoch, Belletra.Basis.Logging.LogEintragDebugLevel.Normal)
+                                    Belletra.Basis.Logging.Anlegen("TSE - Keine TransaktionsID für Beleg " & BelegNr & " erhalten - KEIN INTERNET ODER TSE OFFLINE", Belletra.Basis.Logging.LibrasModul.POS, Belletra.Basis.Logging.Wichtigkeit.Warnung, Belletra.Basis.Logging.LogEintragDebugLevel.Normal)
                                 Else
-                                    Belletra.Basis.Logging.Anlegen("TSE - KEIN INTERNET ODER TSE OFFLINE - TransaktionsID " & .TransactionGuid, Belletra.Basis.Logging.LibrasModul.KassenSichV, Belletra.Basis.Logging.Wichtigkeit.hoch, Belletra.Basis.Logging.LogEintragDebugLevel.Normal)
+                                    Belletra.Basis.Logging.Anlegen("TSE - KEIN INTERNET ODER TSE OFFLINE - TransaktionsID " & .TransactionGuid, Belletra.Basis.Logging.LibrasModul.POS, Belletra.Basis.Logging.Wichtigkeit.Warnung, Belletra.Basis.Logging.LogEintragDebugLevel.Normal)
                                     .TransactionGuid = ""
                                 End If
 
@@ -1126,7 +1125,7 @@ Public Class clsDaten_Belege
             Get_Beleg()
             Return BelegNr
         Catch ex As Exception
-            Belletra.Basis.Logging.Alert(Belletra.Basis.Logging.LibrasModul.LibrasVorgaben, "Fehler beim Anlegen eines Belegs, Nummernkreis evt. noch gesperrt", ex)
+            Belletra.Basis.Logging.Alert(Belletra.Basis.Logging.LibrasModul.POS, "Fehler beim Anlegen eines Belegs, Nummernkreis evt. noch gesperrt", ex)
             MsgBox("Fehler beim Anlegen eines Belegs: " & ex.ToString)
             Quatero.Basis.Nummernkreise.UnlockKasse(Me.KassenNr)
             Return 0

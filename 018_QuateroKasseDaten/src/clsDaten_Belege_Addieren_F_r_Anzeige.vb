@@ -109,14 +109,14 @@ Public Class clsDaten_Belege_Addieren_Für_Anzeige
 
         For Each objBeleg As clsDaten_Belege_Addieren_Row In objColBelege
             If objBeleg.Markiert Then
-                SummeDerMarkiertenBelege = SummeDerMarkiertenBelege + objBeleg.ZahlungsBetrag.NZ.SetNachkomma(2)
+                SummeDerMarkiertenBelege = SummeDerMarkiertenBelege + Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(Quatero.Basis.Datentypen.UtilDouble.NZ(objBeleg.ZahlungsBetrag), 2)
             End If
         Next
 
         If Not objColBelege_DB2 Is Nothing Then
             For Each objBeleg As clsDaten_Belege_DB2_Addieren_Row In objColBelege_DB2
                 If objBeleg.Markiert Then
-                    SummeDerMarkiertenBelege = SummeDerMarkiertenBelege + objBeleg.ZahlungsBetrag.NZ.SetNachkomma(2)
+                    SummeDerMarkiertenBelege = SummeDerMarkiertenBelege + Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(Quatero.Basis.Datentypen.UtilDouble.NZ(objBeleg.ZahlungsBetrag), 2)
                 End If
             Next
         End If

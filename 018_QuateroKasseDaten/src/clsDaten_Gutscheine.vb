@@ -264,7 +264,7 @@ Public Class clsDaten_Gutscheine
             dt = SqlConnector.GetData("SELECT  ArtikelNummer, VorgangsArt, VK, GutscheinVonFilialNr" &
                                       " From KassenVorgänge WHERE KassenNr=" & KassenNr & " AND BelegNr=" & BelegNr &
                                       " AND (VorgangsArt='" & clsDaten_Vorgänge.eVorgangsArt.Gutschein &
-                                      "' Or VorgangsArt='" & clsDaten_Vorgänge.eVorgangsArt.GutscheinVerzehr &
+                                      "' Or VorgangsArt='" & clsDaten_Vorgänge.eVorgangsArt.GutscheiEinlösen &
                                       "') AND isnull(ISBN,'')<>'Fremd Gutschein'")
 
             ' VK > 0 is a voucher sold on this receipt, and it gets cancelled. VK <= 0 is a
@@ -340,7 +340,7 @@ Public Class clsDaten_Gutscheine
         ' 0.
         objUpdate.AddFeldWithValue("Eingelöst_AM", Now)
         objUpdate.Execute()
-        ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Gutschein " & GutschriftNr & " geändert. Betrag=" & Betrag.ToString & ", Erledigt=" & Erledigt.ToString, ProgLog.Wichtigkeit.Hoch)
+        ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Gutschein " & GutschriftNr & " geändert. Betrag=" & Betrag.ToString & ", Erledigt=" & Erledigt.ToString, ProgLog.Wichtigkeit.sehr_kritisch)
         ' The local row is written first and stays changed whatever the online call returns.
         ' Online, Erledigt 0 reopens the voucher and any other value marks it done.
         If Belletra.Basis.Variables.GlobalVar.Filialmodul_Gutschein_Offline = False Then
@@ -398,7 +398,7 @@ Public Class clsDaten_Gutscheine
                 objBon.Drucken(Bon.DruckArt.Drucken, Nothing, "")
                 EvrovanWpfMsgBox.Show("Kasse", "GSLöschen", "Bitte zahlen Sie den Betrag von: " & UtilDouble.SetNachkomma(Betrag, 2).ToString & " an den Kunden aus", "Gutschein auszahlen", "Betrag jetzt auszahlen", "")
                 KassenSchubladeÖffnen()
-                ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Gutschein gelöscht: " & GutschriftNr, ProgLog.Wichtigkeit.Mittel)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Gutschein gelöscht: " & GutschriftNr, ProgLog.Wichtigkeit.kritisch)
             End If
         Catch ex As Exception
             MsgBox(ex.ToString)

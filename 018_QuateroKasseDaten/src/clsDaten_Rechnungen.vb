@@ -5,7 +5,7 @@ Imports Quatero.Basis.Vorgaben
 Imports Quatero.Basis.Datentypen.UtilDateTime
 Imports System.Globalization
 
-Public Class clsDaten_Rechnungen
+Partial Public Class clsDaten_Rechnungen
     Public Property VorgangNummer As String
     Public Property RechnungNummer As String
     Public Property LieferscheinNummer As String
@@ -31,7 +31,7 @@ Public Class clsDaten_Rechnungen
 
         ArtikelDaten.Menge = UtilDouble.NZ(r("Stueck"))
         ArtikelDaten.MwstKz = UtilString.NZ(r("Mwst"), eMwsSatz.Voll)
-        If IsStringLeer(ArtikelDaten.MwstKz) Then ArtikelDaten.MwstKz = eArtikelMwstSatz.Voll
+        If IsStringLeer(ArtikelDaten.MwstKz) Then ArtikelDaten.MwstKz = eMwsSatz.Voll
         ArtikelDaten.Text1 = UtilString.NZ(r("Text1"), "")
         ArtikelDaten.Matchcode = UtilString.NZ(r("Matchcode"), "")
         ArtikelDaten.ArtikelNummer = "LS_" & UtilString.NZ(r("KopfNummer"), "") & "_" & UtilInt.NZ(r("LaufendeNummer"), 0)
@@ -107,7 +107,7 @@ Public Class clsDaten_Rechnungen
             DT = GetRechnungen_DT("Nummer=" & VorgangNummerSql(), False)
 
             If Not DT Is Nothing AndAlso DT.Rows.Count > 0 Then
-                Ergebnis = SetNachkomma(UtilDouble.NZ(DT.Rows(0)("Gesamtbetrag")), 2)
+                Ergebnis = UtilDouble.SetNachkomma(UtilDouble.NZ(DT.Rows(0)("Gesamtbetrag")), 2)
             End If
         End If
 

@@ -82,7 +82,7 @@ Public Class Vorgänge
                 .MWSt = ArtikelDaten.MwstKz
             Else
                 ' This source falls back to the half VAT rate, the other source to the full rate.
-                .MWSt = Mwst.HalberSatz
+                .MWSt = eMwsSatz.Halb
             End If
             ' Must follow the VAT code above, because the rate is derived from it.
             .MwstSatz = globalVorgaben.GetMwstFaktor(.MWSt, False, False)
@@ -174,7 +174,7 @@ Public Class Vorgänge
             If Not IsStringLeer(ArtikelDaten.MwstKz) Then
                 .MWSt = ArtikelDaten.MwstKz
             Else
-                .MWSt = Mwst.Voll
+                .MWSt = eMwsSatz.Voll
             End If
             .MwstSatz = globalVorgaben.GetMwstFaktor(.MWSt, False, False)
             '<--ShopBrutto-->

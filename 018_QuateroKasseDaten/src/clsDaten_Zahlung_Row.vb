@@ -2,7 +2,7 @@ Imports System.ComponentModel
 Imports Quatero.Basis
 Imports Quatero.Basis.Datentypen
 Imports lorreZo
-Imports Quatero.Kasse.Daten.KassenZahlungenTableAdapters
+Imports Belletra.POS.KassenZahlungenTableAdapters
 
 ''' <summary>
 ''' Wraps one KassenzahlungenRow for binding. Every field is read from and written to that row

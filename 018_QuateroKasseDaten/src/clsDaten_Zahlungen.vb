@@ -18,7 +18,7 @@ Public Class clsDaten_Zahlungen
     Public Event CollectionChanged As NotifyCollectionChangedEventHandler
 
 
-    Public objZahlungenTableAdapter As Quatero.Kasse.Daten.KassenZahlungenTableAdapters.KassenzahlungenTableAdapter
+    Public objZahlungenTableAdapter As KassenZahlungenTableAdapters.KassenzahlungenTableAdapter
     Private objColZahlungen As ObservableCollection(Of clsDaten_Zahlung_Row)
     Private dtZahlungen As KassenZahlungen.KassenzahlungenDataTable
     Private Property ZahlungHandlerGesetzt As Boolean
@@ -155,7 +155,7 @@ Public Class clsDaten_Zahlungen
 
             ' This local adapter hides the field of the same name, so copying works even before
             ' the field has been set.
-            Dim objZahlungenTableAdapter As New Quatero.Kasse.Daten.KassenZahlungenTableAdapters.KassenzahlungenTableAdapter
+            Dim objZahlungenTableAdapter As New KassenZahlungenTableAdapters.KassenzahlungenTableAdapter
             Dim objNeueZahlungTable As KassenZahlungen.KassenzahlungenDataTable
             Dim objNeueZahlung As KassenZahlungen.KassenzahlungenRow
             Dim objAlteZahlungTable As DataTable
@@ -236,7 +236,7 @@ Public Class clsDaten_Zahlungen
         Try
 
             Dim objZahlungenTable As DataTable
-            Dim objZahlungenTableAdapter As New Quatero.Kasse.Daten.KassenZahlungenTableAdapters.KassenzahlungenTableAdapter
+            Dim objZahlungenTableAdapter As New KassenZahlungenTableAdapters.KassenzahlungenTableAdapter
             Dim objGoBDTool As New GoBD_Tools
             Dim objGoBDStru As New GoBD_Tools.GoBD_Strukt
             Dim strPrüfProtokoll As String
@@ -266,9 +266,9 @@ Public Class clsDaten_Zahlungen
                                        "Mögliche Belegmanipulation gefunden",
                                        "OK",
                                        Nothing)
-                    ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse_Daten,
+                    ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse,
                                     strPrüfProtokoll,
-                                    ProgLog.Wichtigkeit.Fehler)
+                                    ProgLog.Wichtigkeit.sehr_kritisch)
 
                     blnAlleOk = False
 
@@ -304,7 +304,7 @@ Public Class clsDaten_Zahlungen
         Try
 
             Dim objZahlungenTable As DataTable
-            Dim objZahlungenTableAdapter As New Quatero.Kasse.Daten.KassenZahlungenTableAdapters.KassenzahlungenTableAdapter
+            Dim objZahlungenTableAdapter As New KassenZahlungenTableAdapters.KassenzahlungenTableAdapter
             Dim objGoBDTool As New GoBD_Tools
             Dim objGoBDStru As New GoBD_Tools.GoBD_Strukt
 
@@ -348,7 +348,7 @@ Public Class clsDaten_Zahlungen
 
         Try
             Dim objZahlungenTable As DataTable
-            Dim objZahlungenTableAdapter As New Quatero.Kasse.Daten.KassenZahlungenTableAdapters.KassenzahlungenTableAdapter
+            Dim objZahlungenTableAdapter As New KassenZahlungenTableAdapters.KassenzahlungenTableAdapter
             Dim objNeueZahlung As KassenZahlungen.KassenzahlungenRow
             Dim objNeueZahlungTable As New KassenZahlungen.KassenzahlungenDataTable
             Dim objAlteZahlung As KassenZahlungen.KassenzahlungenRow

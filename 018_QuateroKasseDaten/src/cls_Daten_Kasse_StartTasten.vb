@@ -101,7 +101,7 @@ Public Class cls_Daten_Kasse_StartTasten
                 ElseIf UtilInt.NumLeer(dt.Rows(0)("AdrNummer")) = False Then
                     ' Reached only when the initials are empty and a number is set. The lookup is
                     ' limited to the staff group.
-                    Return Vorgabewerte.SqlConnector.DLookUp("Suchname", "Adressen", "Nummer=" & dt.Rows(0)("AdrNummer") & " AND Gruppe=" & AdrGruppe.Personale)
+                    Return Vorgabewerte.SqlConnector.DLookUp("Suchname", "Adressen", "Nummer=" & dt.Rows(0)("AdrNummer") & " AND Gruppe=" & AdrGruppe.Personal)
 
                 End If
             End If

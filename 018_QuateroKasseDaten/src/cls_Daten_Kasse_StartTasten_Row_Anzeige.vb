@@ -17,7 +17,7 @@ Public Class cls_Daten_Kasse_StartTasten_Row_Anzeige
     Public ReadOnly Property SuchName() As String
         Get
             If UtilInt.NumLeer(AdrNummer) = False Then
-                Dim objAdresse As New Adresse(AdrNummer, AdrGruppe.Personale, EingrenzungSuche.Keine)
+                Dim objAdresse As New Adresse(AdrNummer, AdrGruppe.Personal, EingrenzungSuche.Keine)
                 Call objAdresse.Nachlesen()
                 Return UtilString.NZ(objAdresse.SuchName)
             Else

@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 Imports System.Collections.ObjectModel
 Imports System.Collections.Specialized
-Imports Quatero.Kasse.Daten.KassenVorgängeTableAdapters
+Imports Belletra.POS.KassenVorgängeTableAdapters
 Imports Quatero.Basis.Datentypen
 Imports Quatero.Basis.Forms
 Imports Quatero.Basis.WPF
@@ -49,7 +49,7 @@ Public Class clsDaten_Vorgänge
     Dim BeimSpeichern As Boolean
     Public Property LagerNummer As Integer = 0
 
-    Public objVorgängeTableAdapter As Quatero.Kasse.Daten.KassenVorgängeTableAdapters.KassenVorgängeTableAdapter
+    Public objVorgängeTableAdapter As KassenVorgängeTableAdapters.KassenVorgängeTableAdapter
 
     Public Event CollectionChanged As NotifyCollectionChangedEventHandler
 
@@ -178,7 +178,7 @@ Public Class clsDaten_Vorgänge
                 If LagerBuchen Then
 
 
-                    objLager = New BelleTra.Artikel.Allgemein.ArtikelBase(r.ArtikelIdent, BelleTra.Artikel.Allgemein.EingrenzungSuche.ohneEinschraenkung)
+                    objLager = New BelleTra.Artikel.Allgemein.ArtikelBase(r.ArtikelIdent, BelleTra.Artikel.Allgemein.EingrenzungSuche.Keine)
                     ' A positive quantity is booked in the second quantity argument. A zero or
                     ' negative quantity goes into the first, negated, so a cancellation row with
                     ' -2 books 2 back.
@@ -186,16 +186,16 @@ Public Class clsDaten_Vorgänge
 
                         If ZahlungsArt = eZahlungsArten.Lieferschein Then
 
-                            Return objLager.LagerBuchen(0, r.Menge, 0, LagerNummer, "Kasse am:" & Now(), 0, False, True, Nothing, Nothing, True, "Kasse in Lierferschein wandeln", 0, "")
+                            Return objLager.LagerBuchenV2(0, r.Menge, 0, False, True, Nothing, Nothing, True, "Kasse in Lierferschein wandeln", 0, "")
 
                         Else
-                            Return objLager.LagerBuchen(0, r.Menge, 0, LagerNummer, "Kasse am:" & Now(), 0, False, True, Nothing, Nothing, True, "Kasse", 0, "")
+                            Return objLager.LagerBuchenV2(0, r.Menge, 0, False, True, Nothing, Nothing, True, "Kasse", 0, "")
 
                         End If
                     Else
                         'Stornos, sollen das Lager für Nichtlager eh nicht hochbuchen
 
-                        Return objLager.LagerBuchen(r.Menge * -1, 0, 0, LagerNummer, "Kasse am:" & Now(), 0, False, True, Nothing, Nothing, True, "Kasse", 0, "")
+                        Return objLager.LagerBuchenV2(r.Menge * -1, 0, 0, False, True, Nothing, Nothing, True, "Kasse", 0, "")
 
                     End If
                 End If
@@ -709,7 +709,7 @@ Public Class clsDaten_Vorgänge
 
                         EvrovanWpfMsgBox.Show(Nothing, Nothing, MsgText, "Mögliche Belegmanipulation gefunden", "OK", Nothing)
 
-                        Quatero.Basis.ProgLog.Anlegen(Quatero.Basis.ProgLog.EvrovanModul.Kasse, MsgText, Quatero.Basis.ProgLog.Wichtigkeit.Warnung)
+                        Quatero.Basis.ProgLog.Anlegen(Quatero.Basis.ProgLog.EvrovanModul.Kasse, MsgText, Quatero.Basis.ProgLog.Wichtigkeit.kritisch)
                         ProtokollOK = False
                         Output_Prüfprotokoll = Output_Prüfprotokoll & MsgText
                     End If
@@ -958,15 +958,15 @@ Public Class clsDaten_Vorgänge
 
             If Not UtilInt.NumLeer(objColVorgänge.Item(Zeile).ArtikelIdent) Then
 
-                objLager = New BelleTra.Artikel.Allgemein.ArtikelBase(objColVorgänge.Item(Zeile).ArtikelIdent, BelleTra.Artikel.Allgemein.EingrenzungSuche.ohneEinschraenkung)
+                objLager = New BelleTra.Artikel.Allgemein.ArtikelBase(objColVorgänge.Item(Zeile).ArtikelIdent, BelleTra.Artikel.Allgemein.EingrenzungSuche.Keine)
 
 
                 If UtilDouble.NZ(objColVorgänge.Item(Zeile).Menge, 0) >= 0 Then
                     ' This mirrors ArtikelBuchen: a positive quantity is booked back through the
                     ' first quantity argument, and a negative one through the second.
-                    objLager.LagerBuchen(objColVorgänge.Item(Zeile).Menge, 0, 0, LagerNummer, "Kasse am:" & Now(), 0, False, True, Nothing, Nothing, True, "Kasse", 0, "")
+                    objLager.LagerBuchenV2(objColVorgänge.Item(Zeile).Menge, 0, 0, False, True, Nothing, Nothing, True, "Kasse", 0, "")
                 Else
-                    objLager.LagerBuchen(0, objColVorgänge.Item(Zeile).Menge, 0, LagerNummer, "Kasse am:" & Now(), 0, False, True, Nothing, Nothing, True, "Kasse", 0, "")
+                    objLager.LagerBuchenV2(0, objColVorgänge.Item(Zeile).Menge, 0, False, True, Nothing, Nothing, True, "Kasse", 0, "")
                 End If
             End If
         End If
@@ -1506,7 +1506,7 @@ Public Class clsDaten_Vorgänge
             PositionNeu.ISBN = ISBN
 
             'Artikelnummer ist hier noch "Nothing" muß also erst ermittelt werden
-            Dim objBundleKopfArtikel As New BelleTra.Artikel.Allgemein.ArtikelBase(BundleDaten.KopfArtikelident, BelleTra.Artikel.Allgemein.EingrenzungSuche.ohneEinschraenkung)
+            Dim objBundleKopfArtikel As New BelleTra.Artikel.Allgemein.ArtikelBase(BundleDaten.KopfArtikelident, BelleTra.Artikel.Allgemein.EingrenzungSuche.Keine)
             objBundleKopfArtikel.Nachlesen()
             ArtikelNummer = objBundleKopfArtikel.Artikelnummer
             PositionNeu.MatchCode = Left(objBundleKopfArtikel.Matchcode, 70)

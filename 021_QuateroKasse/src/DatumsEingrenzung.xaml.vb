@@ -224,7 +224,7 @@ Public Class DatumsEingrenzung
         If Not DatumEingabeMoeglich Then
             ' nur für Heute
             If Not UtilString.IsStringLeer(strZeitraum) AndAlso strZeitraum <> "Heute" Then
-                EvrovanMsgBox.Show("Sie können hier nur den aktuellen Tag wählen", EvrovanMsgBoxStyle.Information)
+                EvrovanMsgBox.Show("Sie können hier nur den aktuellen Tag wählen", EvrovanMsgBoxStyle.PictureInformation)
                 cbxZeitraum.SelectedItem = 1
                 ' Setting the property re-enters ZeitraumDefaultChanged with "Heute", which passes
                 ' the check and resets the combo. If it is already Heute, no callback fires.

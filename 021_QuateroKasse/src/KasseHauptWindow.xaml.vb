@@ -7,7 +7,6 @@ Imports Quatero.Basis.Forms
 Imports Quatero.Basis.Registry
 Imports Quatero.Basis.WPF
 Imports Quatero.Kasse.Daten
-Imports Quatero.Basis
 Imports System.Windows.Threading
 Imports System.ComponentModel
 Imports System.Windows.Media.Animation
@@ -210,7 +209,7 @@ Partial Public Class KasseHauptWindow
     Public Sub doSuchBegriff_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Input.KeyEventArgs)
 
 
-        If VorgabenVerwalten.globalVorgaben.ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Suchbegriff KeyDown " & CType(e.Key, Integer).ToString, ProgLog.Wichtigkeit.Info)
+        If VorgabenVerwalten.globalVorgaben.ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Suchbegriff KeyDown " & CType(e.Key, Integer).ToString, ProgLog.Wichtigkeit.unkritisch)
 
         If e.Key = Key.Enter Or e.Key = Key.Tab Then
 
@@ -324,9 +323,9 @@ Partial Public Class KasseHauptWindow
         Else
             ' Prüfen ob Belege ohne Abschluss vorhanden
             If Me.DataContext.objBelegeDaten.BelegeOhneAbschlussVorhanden Then
-                If EvrovanMsgBox.Show("Es sind noch Belege ohne Abschluss im System", EvrovanMsgBoxStyle.YesNo, "Kassenabschluss durchführen", "Ohne Abschluss beenden", "Kassenabschluss") = EvrovanMsgBoxResult.Yes Then
+                If EvrovanMsgBox.Show("Es sind noch Belege ohne Abschluss im System", EvrovanMsgBoxStyle.ButtonYesNo, "Kassenabschluss durchführen", "Ohne Abschluss beenden", "Kassenabschluss") = EvrovanMsgBoxResult.EvrovanYes Then
 
-                    EvrovanMsgBox.Show("Bitte klicken Sie für den Abschluss in der Menüzeile auf ENDE - Kassenabschluss", Quatero.Basis.Forms.EvrovanMsgBoxStyle.OkOnly, "Abschluss durchführen")
+                    EvrovanMsgBox.Show("Bitte klicken Sie für den Abschluss in der Menüzeile auf ENDE - Kassenabschluss", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly, "Abschluss durchführen")
 
                     ' Exit Sub skips stopping the service, since the window stays open.
                     e.Cancel = True
@@ -411,7 +410,7 @@ Partial Public Class KasseHauptWindow
             e.Handled = True
         ElseIf (e.Key >= 35 And e.Key <= 43) Or (e.Key >= 75 And e.Key <= 83) Or (e.Key >= 44 And e.Key <= 69) Then
 
-            If VorgabenVerwalten.globalVorgaben.ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Kassenvorgang start KeyCode: " & e.Key, ProgLog.Wichtigkeit.Info)
+            If VorgabenVerwalten.globalVorgaben.ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Kassenvorgang start KeyCode: " & e.Key, ProgLog.Wichtigkeit.unkritisch)
 
             If Not Me.DataContext Is Nothing Then
                 CType(Me.DataContext, Object).btnNeuerVorgang_KeyDown(sender, e)

@@ -14,7 +14,7 @@ Public Class KasseMain_MenüAufrufe
         '****************************************************************************************************************
         If m_Hauptform.KasseMussNeuGestartetWerden Then
             EvrovanMsgBox.Show("Der aktuelle Tag wurde bereits abgeschlossen, es sind keine Buchungen mehr möglich",
-                            EvrovanMsgBoxStyle.OKOnly)
+                            EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
         '****************************************************************************************************************
@@ -47,7 +47,7 @@ Public Class KasseMain_MenüAufrufe
         '****************************************************************************************************************
         If m_Hauptform.KasseMussNeuGestartetWerden Then
             EvrovanMsgBox.Show("Der aktuelle Tag wurde bereits abgeschlossen, es sind keine Buchungen mehr möglich",
-                            EvrovanMsgBoxStyle.OKOnly)
+                            EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
         '****************************************************************************************************************
@@ -122,7 +122,7 @@ Public Class KasseMain_MenüAufrufe
 
         '****************************************************************************************************************
         If m_Hauptform.KasseMussNeuGestartetWerden Then
-            EvrovanMsgBox.Show("Der aktuelle Tag wurde bereits abgeschlossen, es sind keine Buchungen mehr möglich", EvrovanMsgBoxStyle.OKOnly)
+            EvrovanMsgBox.Show("Der aktuelle Tag wurde bereits abgeschlossen, es sind keine Buchungen mehr möglich", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
         '****************************************************************************************************************
@@ -165,7 +165,7 @@ Public Class KasseMain_MenüAufrufe
 
         '****************************************************************************************************************
         If m_Hauptform.KasseMussNeuGestartetWerden Then
-            EvrovanMsgBox.Show("Der aktuelle Tag wurde bereits abgeschlossen, es sind keine Buchungen mehr möglich", EvrovanMsgBoxStyle.OKOnly)
+            EvrovanMsgBox.Show("Der aktuelle Tag wurde bereits abgeschlossen, es sind keine Buchungen mehr möglich", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
         '****************************************************************************************************************
@@ -180,7 +180,7 @@ Public Class KasseMain_MenüAufrufe
             objBelegTools.AktKassenNr = m_Hauptform.KassenNr
             objBelegTools.Start()
         Else
-            EvrovanMsgBox.Show("Für den aktuellen Tag sind noch keine Buchungen vorhanden", EvrovanMsgBoxStyle.OKOnly)
+            EvrovanMsgBox.Show("Für den aktuellen Tag sind noch keine Buchungen vorhanden", EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
 
     End Sub

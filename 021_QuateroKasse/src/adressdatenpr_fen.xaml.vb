@@ -120,7 +120,7 @@ Public Class AdressDatenPrüfen
 
     End Sub
 
-    Private Sub cboBonAusgabeArt_SelectionChanged(sender As Object, e As Controls.SelectionChangedEventArgs)
+    Private Sub cboBonAusgabeArt_SelectionChanged(sender As Object, e As System.Windows.Controls.SelectionChangedEventArgs)
 
         ' Receipt type 1 needs an e-mail address and type 2 a mobile number. Otherwise the choice
         ' is reset to 0.

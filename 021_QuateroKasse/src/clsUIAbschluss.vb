@@ -1,7 +1,6 @@
 Imports Quatero.Kasse.Daten
 Imports Quatero.Basis
 Imports Belletra.Basis.Variables
-Imports Quatero.Basis
 Imports Quatero.Basis.Forms
 Imports Quatero.Basis.WPF
 Imports Quatero.Basis.Datentypen
@@ -521,7 +520,7 @@ Public Class clsUIAbschluss
                 frmCtrls.AbschlussFensterNachVorne()
                 ' The second button ("Nein - bin fertig") has the focus, so pressing Enter skips
                 ' the detail list. Only a return of 6 prints it.
-                If EvrovanWpfMsgBox.Show("Kasse", "AbschlussDetailFrage", "Möchten Sie zusätzlich die Kassenvorgänge im Detail", "Detailliste drucken", "Drucken", "Nein - bin fertig", "", Nothing, "", Nothing, Nothing, EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.Alle, EvrovanWpfMsgBox.FocusedButton.Button2) = 6 Then
+                If EvrovanWpfMsgBox.Show("Kasse", "AbschlussDetailFrage", "Möchten Sie zusätzlich die Kassenvorgänge im Detail", "Detailliste drucken", "Drucken", "Nein - bin fertig", "", Nothing, "", Nothing, Nothing, EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.AlleArbeitsplätze, EvrovanWpfMsgBox.FocusedButton.Button2) = 6 Then
                     DetailsStarten()
 
                 End If
@@ -572,7 +571,7 @@ Public Class clsUIAbschluss
     ''' receipt and TSE export are created, and only then is the report printed.
     ''' </summary>
     Private Sub AbschlussStarten()
-        ProgLog.Anlegen(ProgLog.EvrovanModul.Abschluss, "Abschluss durchführen wurde geklickt")
+        ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Abschluss durchführen wurde geklickt")
 
         Try
             ' The constructor path leaves Kassierer at 0, so a cashier must be chosen in the form
@@ -593,7 +592,7 @@ Public Class clsUIAbschluss
                 ' Going on past a warning is logged as a warning.
                 iAntwort = EvrovanWpfMsgBox.Show("Kasse", "Abschluss", "Achtung, es wurden Buchungsfehler gefunden (siehe Anzeige rechte Seite). Wirklich fortsetzen?", "Buchungsfehler entdeckt", "Abbrechen", "Abschluss fortsetzen")
                 If iAntwort = 6 Then Exit Sub
-                ProgLog.Anlegen(ProgLog.EvrovanModul.Abschluss, "Abschluss wurde trotz Fehler durchgeführt:" & KassenNr.ToString, ProgLog.Wichtigkeit.Warnung)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Abschluss wurde trotz Fehler durchgeführt:" & KassenNr.ToString, ProgLog.Wichtigkeit.kritisch)
             End If
             'Wenn Bargeld NULL ist und noch nichts gezählt wurde
             If UtilDouble.NumLeer(objGezaehlt.Ist_Betrag) Then
@@ -610,41 +609,41 @@ Public Class clsUIAbschluss
             If UtilDouble.NumLeer(objGezaehlt.Ist_Betrag_Telecash) And Not UtilDouble.NumLeer(objSollBetraege.Soll_Betrag_Telecash) Then
                 iAntwort = EvrovanWpfMsgBox.Show("Kasse", "Abschluss", "Achtung, der Telecash-Betrag wurde nicht ausgefüllt. Wirklich fortsetzen?", "Telecash-Betrag nicht befüllt", "Abbrechen", "Abschluss fortsetzen")
                 If iAntwort = 6 Then Exit Sub
-                ProgLog.Anlegen(ProgLog.EvrovanModul.Abschluss, "Abschluss wurde trotz fehlender Telecash-Eingabe durchgeführt:" & KassenNr.ToString, ProgLog.Wichtigkeit.Warnung)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Abschluss wurde trotz fehlender Telecash-Eingabe durchgeführt:" & KassenNr.ToString, ProgLog.Wichtigkeit.kritisch)
             End If
 
             If UtilDouble.NumLeer(objGezaehlt.Ist_Betrag_BuecherScheck) And Not UtilDouble.NumLeer(objSollBetraege.Soll_Betrag_BuecherScheck) Then
                 iAntwort = EvrovanWpfMsgBox.Show("Kasse", "Abschluss", "Achtung, der Bücherscheck-Betrag wurde nicht ausgefüllt. Wirklich fortsetzen?", "Bücherscheck-Betrag nicht ausgefüllt", "Abbrechen", "Abschluss fortsetzen")
                 If iAntwort = 6 Then Exit Sub
-                ProgLog.Anlegen(ProgLog.EvrovanModul.Abschluss, "Abschluss wurde trotz fehlender Bücherscheck-Eingabe durchgeführt:" & KassenNr.ToString, ProgLog.Wichtigkeit.Warnung)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Abschluss wurde trotz fehlender Bücherscheck-Eingabe durchgeführt:" & KassenNr.ToString, ProgLog.Wichtigkeit.kritisch)
             End If
             If UtilDouble.NumLeer(objGezaehlt.Ist_Betrag_Last) And Not UtilDouble.NumLeer(objSollBetraege.Soll_Betrag_Last) Then
                 iAntwort = EvrovanWpfMsgBox.Show("Kasse", "Abschluss", "Achtung, der Lastschrift-Betrag wurde nicht ausgefüllt. Wirklich fortsetzen?", "Lastschrift-Betrag nicht ausgefüllt", "Abbrechen", "Abschluss fortsetzen")
                 If iAntwort = 6 Then Exit Sub
-                ProgLog.Anlegen(ProgLog.EvrovanModul.Abschluss, "Abschluss wurde trotz fehlender Lastschrift-Eingabe durchgeführt:" & KassenNr.ToString, ProgLog.Wichtigkeit.Warnung)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Abschluss wurde trotz fehlender Lastschrift-Eingabe durchgeführt:" & KassenNr.ToString, ProgLog.Wichtigkeit.kritisch)
             End If
 
             If UtilDouble.NumLeer(objGezaehlt.Ist_Betrag_Maestro) And Not UtilDouble.NumLeer(objSollBetraege.Soll_Betrag_Maestro) Then
                 iAntwort = EvrovanWpfMsgBox.Show("Kasse", "Abschluss", "Achtung, der KrediMaestrotkarten-Betrag wurde nicht ausgefüllt. Wirklich fortsetzen?", "Maestrokarten-Betrag nicht ausgefüllt", "Abbrechen", "Abschluss fortsetzen")
                 If iAntwort = 6 Then Exit Sub
-                ProgLog.Anlegen(ProgLog.EvrovanModul.Abschluss, "Abschluss wurde trotz fehlender Maestrokarten-Eingabe durchgeführt:" & KassenNr.ToString, ProgLog.Wichtigkeit.Warnung)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Abschluss wurde trotz fehlender Maestrokarten-Eingabe durchgeführt:" & KassenNr.ToString, ProgLog.Wichtigkeit.kritisch)
             End If
             If UtilDouble.NumLeer(objGezaehlt.Ist_Betrag_Kredit) And Not UtilDouble.NumLeer(objSollBetraege.Soll_Betrag_Kredit) Then
                 iAntwort = EvrovanWpfMsgBox.Show("Kasse", "Abschluss", "Achtung, der Kreditkarten-Betrag wurde nicht ausgefüllt. Wirklich fortsetzen?", "Kreditkarten-Betrag nicht ausgefüllt", "Abbrechen", "Abschluss fortsetzen")
                 If iAntwort = 6 Then Exit Sub
-                ProgLog.Anlegen(ProgLog.EvrovanModul.Abschluss, "Abschluss wurde trotz fehlender Kreditkarten-Eingabe durchgeführt:" & KassenNr.ToString, ProgLog.Wichtigkeit.Warnung)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Abschluss wurde trotz fehlender Kreditkarten-Eingabe durchgeführt:" & KassenNr.ToString, ProgLog.Wichtigkeit.kritisch)
             End If
 
             If UtilDouble.NumLeer(m_objGezählt.Abschöpfung) Then
-                iAntwort = EvrovanWpfMsgBox.Show("Kasse", "Abschluss", "Achtung, Es wurde kein Abschöpfungsbetrag eingetragen. Wirklich fortsetzen?", "Abschöpfung nicht ausgefüllt", "Abschöpfung vergessen", "Keine Abschöpfung", Nothing, Nothing, Nothing, Nothing, Nothing, EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.Alle)
+                iAntwort = EvrovanWpfMsgBox.Show("Kasse", "Abschluss", "Achtung, Es wurde kein Abschöpfungsbetrag eingetragen. Wirklich fortsetzen?", "Abschöpfung nicht ausgefüllt", "Abschöpfung vergessen", "Keine Abschöpfung", Nothing, Nothing, Nothing, Nothing, Nothing, EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.AlleArbeitsplätze)
 
                 ' Here the first button is "Abschöpfung vergessen" and stops the closing. Both
                 ' answers are logged.
                 If iAntwort = 6 Then
-                    ProgLog.Anlegen(ProgLog.EvrovanModul.Abschluss, "Abschluss Abschöpfung vergessen beantwortet mit nein!" & KassenNr.ToString, ProgLog.Wichtigkeit.Warnung)
+                    ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Abschluss Abschöpfung vergessen beantwortet mit nein!" & KassenNr.ToString, ProgLog.Wichtigkeit.kritisch)
                     Exit Sub
                 Else
-                    ProgLog.Anlegen(ProgLog.EvrovanModul.Abschluss, "Abschluss ohne Abschöpfung abgeschlossen" & KassenNr.ToString, ProgLog.Wichtigkeit.Warnung)
+                    ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Abschluss ohne Abschöpfung abgeschlossen" & KassenNr.ToString, ProgLog.Wichtigkeit.kritisch)
                 End If
             End If
 
@@ -913,7 +912,7 @@ Public Class clsUIAbschluss
             ' The TSE export runs only with KassenSichV active and TSS version 2. It covers
             ' VonDatum up to now for this till's client. The file goes to the data path under
             ' Kasse\Abschluss, named by AbschlussNr.
-            If VorgabenVerwalten.globalVorgaben().KassenSichV_Aktiv And GlobalVar.Fiskaly_TssVersion = Belletra.Basis.GlobaleVariablen.TssVersionType.Version2 Then
+            If VorgabenVerwalten.globalVorgaben().KassenSichV_Aktiv And GlobalVar.Fiskaly_TssVersion = Belletra.Basis.GlobaleVariablen.TssVersionType.TssVersionV2 Then
                 Dim objClient As Belletra.POS.FiskalyConnector.FiskalyClient
                 objClient = KassenSichV.getClient(GlobalVar.Fiskaly_TssVersion)
                 Dim Pfad As String = App.ProgPfad.DatenPfad & "Kasse\Abschluss"

@@ -2,7 +2,6 @@ Imports System.Windows
 Imports Quatero.Kasse.Daten
 Imports Quatero.Basis
 Imports Belletra.POS
-Imports Quatero.Basis
 Imports Quatero.Basis.Datentypen
 Imports Quatero.Basis.WPF
 Imports Quatero.Basis.Forms
@@ -31,7 +30,7 @@ Public Class clsUIAnzahlung_Anlegen
     ''' Captured from the first TextChanged of the amount box. It is only used to refocus that box
     ''' after a zero amount.
     ''' </summary>
-    Public Property AnzahlungBetragFeldInForm As Controls.TextBox
+    Public Property AnzahlungBetragFeldInForm As System.Windows.Controls.TextBox
     Private m_BetragFocusSetzen As Boolean
     Public Property BetragFocusSetzen() As Boolean
         Get
@@ -230,7 +229,7 @@ Public Class clsUIAnzahlung_Anlegen
     Private Sub Anzahlung_Ende()
         m_HautpForm.KasseAufErfassenModusSetzen()
     End Sub
-    Public Sub tbx_Anzahlung_Bezeichnung_TextChanged(sender As Object, e As Controls.TextChangedEventArgs)
+    Public Sub tbx_Anzahlung_Bezeichnung_TextChanged(sender As Object, e As System.Windows.Controls.TextChangedEventArgs)
     End Sub
     Public Sub AnzahlungSucheKeyDown(sender As Object, e As Input.KeyEventArgs)
         If e.Key = Input.Key.Escape Then
@@ -238,11 +237,11 @@ Public Class clsUIAnzahlung_Anlegen
             Anzahlung_Ende()
         End If
     End Sub
-    Public Sub tbx_Anzahlung_Betrag_TextChanged(sender As Object, e As Controls.TextChangedEventArgs)
+    Public Sub tbx_Anzahlung_Betrag_TextChanged(sender As Object, e As System.Windows.Controls.TextChangedEventArgs)
         If AnzahlungBetragFeldInForm Is Nothing Then
             ' TryCast yields Nothing for a sender that is not a TextBox, so capture is retried on
             ' the next change.
-            AnzahlungBetragFeldInForm = TryCast(sender, Controls.TextBox)
+            AnzahlungBetragFeldInForm = TryCast(sender, System.Windows.Controls.TextBox)
 
         End If
     End Sub

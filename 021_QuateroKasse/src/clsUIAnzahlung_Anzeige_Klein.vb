@@ -2,7 +2,6 @@ Imports System.Windows
 Imports Quatero.Kasse.Daten
 Imports Quatero.Basis
 Imports Belletra.POS
-Imports Quatero.Basis
 Imports Quatero.Basis.Datentypen
 Imports Quatero.Basis.WPF
 Imports Quatero.Basis.Forms
@@ -212,7 +211,7 @@ Public Class clsUIAnzahlung_Anzeige_Klein
         Rows.AdrGruppe = Me.Kunden_Gruppe
         ' With no deposits found, the user is told and the screen closes straight away.
         If Not Rows.Get_Anzahlung_Kunde() Then
-            Quatero.Basis.Forms.EvrovanMsgBox.Show("Es wurden für den Kunden keine Anzahlungen gefunden", Quatero.Basis.Forms.EvrovanMsgBoxStyle.OkOnly)
+            Quatero.Basis.Forms.EvrovanMsgBox.Show("Es wurden für den Kunden keine Anzahlungen gefunden", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly)
             AnzahlungSuchenEnde()
         End If
     End Sub

@@ -74,9 +74,9 @@ Public Class clsUIBelegeTools_Storno
 
 
         ' Only a Yes answer changes anything; any other result leaves the receipt as it is.
-        Select Case Show("Beleg: " & m_objBelegeTools.AktBelegNr, EvrovanMsgBoxStyle.YesNo + EvrovanMsgBoxStyle.DefaultButton2 _
-        + EvrovanMsgBoxStyle.Information, stext, "Abbrechen", "Storno")
-            Case EvrovanMsgBoxResult.Yes
+        Select Case Show("Beleg: " & m_objBelegeTools.AktBelegNr, EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.DefaultButton2 _
+        + EvrovanMsgBoxStyle.PictureInformation, stext, "Abbrechen", "Storno")
+            Case EvrovanMsgBoxResult.EvrovanYes
                 Dim objBeleg As New clsDaten_Belege(m_objBelegeTools.KassenNrVomBeleg, m_objBelegeTools.AktBelegNr)
                 Dim ZahlDaten As Boolean = True
                 Dim objZahlDaten As New clsDaten_Zahlungen(m_objBelegeTools.KassenNrVomBeleg, m_objBelegeTools.AktBelegNr)

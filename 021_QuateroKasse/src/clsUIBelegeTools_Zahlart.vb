@@ -81,7 +81,7 @@ Public Class clsUIBelegeTools_Zahlart
             ElseIf i > 1 Then
                 ' Only No stops here. Any other answer carries on and changes all payments of the
                 ' receipt.
-                If Show("Dieser Beleg hat mehr als eine Zahlungen ", 4, "Alle Zahlungen ändern", "Abbrechen", "Zahlungsart ändern") = EvrovanMsgBoxResult.No Then
+                If Show("Dieser Beleg hat mehr als eine Zahlungen ", 4, "Alle Zahlungen ändern", "Abbrechen", "Zahlungsart ändern") = EvrovanMsgBoxResult.EvrovanNo Then
                     Exit Sub
                 End If
             End If

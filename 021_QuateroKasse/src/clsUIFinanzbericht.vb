@@ -1041,11 +1041,11 @@ Public Class clsUIFinanzbericht
             Rechnungen = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Rechnungen)
             Einzahlungen = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Einzahlungen)
             Auszahlungen = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Auszahlungen)
-            Gutscheine = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Gutscheine)
-            Gutschriften = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Gutschriften)
-            Artikel_Voll = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Artikel_Voll)
-            Artikel_Halb = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Artikel_Halb)
-            Artikel_Ohne = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Artikel_Ohne)
+            Gutscheine = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Gutschein)
+            Gutschriften = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Gutschrift)
+            Artikel_Voll = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Artikel)
+            Artikel_Halb = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Bücher)
+            Artikel_Ohne = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.OhneMwst)
             Artikel_Voll_Aus = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Anzahl_Artikel_Voll)
             Artikel_Halb_Aus = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Anzahl_Artikel_Halb)
             Artikel_Ohne_Aus = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Anzahl_Artikel_Ohne)
@@ -1132,36 +1132,36 @@ Public Class clsUIFinanzbericht
             ' is set. An overall query moved below this point would run with the last type still
             ' set.
             .ZahlungsArt = Daten.Vorgabewerte.eZahlungsArten.EC
-            Tele_Artikel_Voll = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Artikel_Voll)
-            Tele_Artikel_Halb = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Artikel_Halb)
-            Tele_Artikel_Ohne = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Artikel_Ohne)
+            Tele_Artikel_Voll = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Artikel)
+            Tele_Artikel_Halb = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Bücher)
+            Tele_Artikel_Ohne = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.OhneMwst)
             Tele_Rechnungen = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Rechnungen)
-            Tele_Gutscheine = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Gutscheine)
-            Tele_Gutschriften = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Gutschriften)
+            Tele_Gutscheine = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Gutschein)
+            Tele_Gutschriften = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Gutschrift)
 
             .ZahlungsArt = Daten.Vorgabewerte.eZahlungsArten.Kreditkarte
-            Kredit_Artikel_Voll = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Artikel_Voll)
-            Kredit_Artikel_Halb = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Artikel_Halb)
-            Kredit_Artikel_Ohne = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Artikel_Ohne)
+            Kredit_Artikel_Voll = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Artikel)
+            Kredit_Artikel_Halb = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Bücher)
+            Kredit_Artikel_Ohne = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.OhneMwst)
             Kredit_Rechnungen = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Rechnungen)
-            Kredit_Gutscheine = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Gutscheine)
-            Kredit_Gutschriften = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Gutschriften)
+            Kredit_Gutscheine = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Gutschein)
+            Kredit_Gutschriften = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Gutschrift)
 
             .ZahlungsArt = Daten.Vorgabewerte.eZahlungsArten.GirocardChip
-            Maestro_Artikel_Voll = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Artikel_Voll)
-            Maestro_Artikel_Halb = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Artikel_Halb)
-            Maestro_Artikel_Ohne = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Artikel_Ohne)
+            Maestro_Artikel_Voll = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Artikel)
+            Maestro_Artikel_Halb = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Bücher)
+            Maestro_Artikel_Ohne = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.OhneMwst)
             Maestro_Rechnungen = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Rechnungen)
-            Maestro_Gutscheine = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Gutscheine)
-            Maestro_Gutschriften = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Gutschriften)
+            Maestro_Gutscheine = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Gutschein)
+            Maestro_Gutschriften = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Gutschrift)
 
             .ZahlungsArt = Daten.Vorgabewerte.eZahlungsArten.Bar
-            Bar_Artikel_Voll = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Artikel_Voll)
-            Bar_Artikel_Halb = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Artikel_Halb)
-            Bar_Artikel_Ohne = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Artikel_Ohne)
+            Bar_Artikel_Voll = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Artikel)
+            Bar_Artikel_Halb = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Bücher)
+            Bar_Artikel_Ohne = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.OhneMwst)
             Bar_Rechnungen = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Rechnungen)
-            Bar_Gutscheine = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Gutscheine)
-            Bar_Gutschriften = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Gutschriften)
+            Bar_Gutscheine = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Gutschein)
+            Bar_Gutschriften = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Gutschrift)
             ' The payment type is left at -1 once all per-type blocks are done.
             .ZahlungsArt = -1
         End With

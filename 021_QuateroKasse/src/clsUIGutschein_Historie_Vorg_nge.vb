@@ -7,7 +7,7 @@ Public Class clsUIGutschein_Historie_Vorgänge
 
 
     Private WithEvents objHistorie As clsUiGutschein_Historie
-    Private WithEvents objGutscheinDaten_Vorgänge = New clsDaten_Vorgänge
+    Private WithEvents objGutscheinDaten_Vorgänge As New clsDaten_Vorgänge
     Public Property dtGefundeneGutscheine_Vorgänge As DataTable
         Get
             Return m_dtGefundeneGutscheine_Vorgänge

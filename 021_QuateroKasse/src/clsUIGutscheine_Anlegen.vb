@@ -245,8 +245,8 @@ Public Class clsUIGutscheine_Anlegen
         ' Yes keeps the form open and focuses the amount field, which needs a captured text box.
         ' No leaves voucher entry.
         If (Gutschein_Betrag = 0) Then
-            GutscheinAbfrage = EvrovanMsgBox.Show("Es kann keine Gutschein mit Betrag 0 angelegt werden", EvrovanMsgBoxStyle.YesNo, "Betrag korrigieren", "Abbrechen", "Gutscheinbetrag 0")
-            If GutscheinAbfrage = EvrovanMsgBoxResult.Yes Then
+            GutscheinAbfrage = EvrovanMsgBox.Show("Es kann keine Gutschein mit Betrag 0 angelegt werden", EvrovanMsgBoxStyle.ButtonYesNo, "Betrag korrigieren", "Abbrechen", "Gutscheinbetrag 0")
+            If GutscheinAbfrage = EvrovanMsgBoxResult.EvrovanYes Then
                 If GutscheinBetragFeldInForm IsNot Nothing Then VisualTools.Focus(GutscheinBetragFeldInForm)
                 Exit Sub
             Else
@@ -309,7 +309,7 @@ Public Class clsUIGutscheine_Anlegen
 
     Private Sub KundenDatenInit()
         Gutschein_KundenName = String.Empty
-        Gutschein_AdrGruppe = AdrGruppe.Kunden
+        Gutschein_AdrGruppe = AdrGruppe.Kunde
         Gutschein_AdrNummer = 0
 
         Gutschein_AdrOrt = ""
@@ -322,7 +322,7 @@ Public Class clsUIGutscheine_Anlegen
 
         ' Nothing, for example when the search is cancelled, clears any previously chosen
         ' customer.
-        obj = Adresse.Suchen(AdrGruppe.Kunden)
+        obj = Adresse.Suchen(AdrGruppe.Kunde)
 
         If obj IsNot Nothing Then
             Gutschein_KundenName = UtilString.NZ(obj.SuchName, "")

@@ -210,7 +210,7 @@ Partial Public Class clsUiKasseMain
     Private Sub ProzenteInRowsSetzen(ByRef r As clsDaten_Vorgänge_Row)
         ' Logged before the eligibility check, so the entry also appears for lines that stay
         ' unchanged.
-        ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse_Positionen, "Position. Rabatt manuell geändert:" & r.KassenNr.ToString & "," & r.BelegNr.ToString & ";" & r.LfdNummer.ToString, ProgLog.Wichtigkeit.Hinweis)
+        ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Position. Rabatt manuell geändert:" & r.KassenNr.ToString & "," & r.BelegNr.ToString & ";" & r.LfdNummer.ToString, ProgLog.Wichtigkeit.unkritisch)
 
         ' Only sale lines with discountable articles change; everything else is left as it is.
         If r.VorgangsArt = Daten.clsDaten_Vorgänge_Row.eVorgangsart.Verkauf And DiverseFunktionen.IstRabattierbar(r.ArtikelIdent) Then
@@ -279,7 +279,7 @@ Partial Public Class clsUiKasseMain
 
     End Sub
     Private Sub BertragOhneMwstInRowsSetzen(ByRef r As clsDaten_Vorgänge_Row)
-        ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse_Positionen, "Position. Mwst aus Preis rechnen:" & r.KassenNr.ToString & "," & r.BelegNr.ToString & ";" & r.LfdNummer.ToString, ProgLog.Wichtigkeit.Hinweis)
+        ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Position. Mwst aus Preis rechnen:" & r.KassenNr.ToString & "," & r.BelegNr.ToString & ";" & r.LfdNummer.ToString, ProgLog.Wichtigkeit.unkritisch)
         If r.VorgangsArt = Daten.clsDaten_Vorgänge_Row.eVorgangsart.Verkauf Then
             ' VK is converted before MWSt is set to ohnwemwst, because the factor is looked up
             ' from the line's old tax code. Example with factor 1.19: VK 11.90 becomes 10.00.
@@ -294,7 +294,7 @@ Partial Public Class clsUiKasseMain
 
         If PositionenVorhanden() Then
             ' Only a result of 6 proceeds; any other result leaves all lines unchanged.
-            If EvrovanWpfMsgBox.Show("KAsse", "MwstRaus", "Artikel um MWST reduzieren", "Mwst wird aus Artikel gerechnet", "Mwst rausrechnen", "Abbrechen", EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.Keine, EvrovanWpfMsgBox.FocusedButton.Button2) = 6 Then
+            If EvrovanWpfMsgBox.Show("KAsse", "MwstRaus", "Artikel um MWST reduzieren", "Mwst wird aus Artikel gerechnet", "Mwst rausrechnen", "Abbrechen", EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.KeineSpeichermöglichkeit, EvrovanWpfMsgBox.FocusedButton.Button2) = 6 Then
                 For Each r In objPositionen.Rows.Rows
                     ' Each line has its own Try. A failing line is reported and logged, the rest
                     ' are still converted, and converted lines stay converted.
@@ -305,7 +305,7 @@ Partial Public Class clsUiKasseMain
                     Catch ex As Exception
 
                         MsgBox("Fehler beim rausrechnen der Mehrwertsteuer für Position " & r.LfdNummer.ToString & ". Bitte wiederholen Sie den Vorgang!")
-                        ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse_Positionen, "Position. Mwst aus Preis rechnen:" & r.KassenNr.ToString & "," & r.BelegNr.ToString & ";" & r.LfdNummer.ToString & " - FEHLER:" & ex.Message, ProgLog.Wichtigkeit.Fehler)
+                        ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Position. Mwst aus Preis rechnen:" & r.KassenNr.ToString & "," & r.BelegNr.ToString & ";" & r.LfdNummer.ToString & " - FEHLER:" & ex.Message, ProgLog.Wichtigkeit.sehr_kritisch)
                     End Try
                 Next
             End If
@@ -349,7 +349,7 @@ Partial Public Class clsUiKasseMain
                     'preis setzen
                     If objPositionen.PositionSelektiert() AndAlso (DiverseFunktionen.IstRabattierbar(objPositionen.SelektierteZeile.ArtikelIdent) OrElse objPositionen.SelektierteZeile.Vk2 = 0) Then
                         ' Reached for discountable articles, or for any article whose Vk2 is 0.
-                        ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse_Positionen, "Position. Preis manuell geändert:" & objPositionen.SelektierteZeile.KassenNr.ToString & "," & objPositionen.SelektierteZeile.BelegNr.ToString & ";" & objPositionen.SelektierteZeile.LfdNummer.ToString, ProgLog.Wichtigkeit.Hinweis)
+                        ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Position. Preis manuell geändert:" & objPositionen.SelektierteZeile.KassenNr.ToString & "," & objPositionen.SelektierteZeile.BelegNr.ToString & ";" & objPositionen.SelektierteZeile.LfdNummer.ToString, ProgLog.Wichtigkeit.unkritisch)
                         ' A manual price replaces any percent discount on the line.
                         objPositionen.SelektierteZeile.Rabatt = 0
 
@@ -593,7 +593,7 @@ Partial Public Class clsUiKasseMain
                 If VorgabenVerwalten.globalVorgaben.F12_NettoBerechnungAktiviert Then
                     MwstAusPositionenRechnen()
                 Else
-                    EvrovanWpfMsgBox.Show("Kasse", "Netto_Meldung", "Die Nettoberechnung wurde in den Einstellungen (Weitere Einstellungen) der Kasse deaktiviert", "Funktion deaktiv", "OK", Nothing, EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.Alle, EvrovanWpfMsgBox.FocusedButton.Button1)
+                    EvrovanWpfMsgBox.Show("Kasse", "Netto_Meldung", "Die Nettoberechnung wurde in den Einstellungen (Weitere Einstellungen) der Kasse deaktiviert", "Funktion deaktiv", "OK", Nothing, EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.AlleArbeitsplätze, EvrovanWpfMsgBox.FocusedButton.Button1)
                 End If
             End If
 

@@ -9,7 +9,6 @@ Imports Quatero.Basis.Datentypen
 Imports Quatero.Kasse.Daten.Vorgabewerte
 Imports Quatero.Kasse.Daten
 Imports Quatero.Basis.WPF
-Imports Quatero.Basis
 
 ''' <summary>
 ''' View model of the payment screen, bound to WPF. It keeps the amounts of the current payment row
@@ -460,7 +459,7 @@ Public Class clsUIKassieren
                         If value = eZahlungsArten.Maestro OrElse value = eZahlungsArten.Kredit OrElse value = eZahlungsArten.EC Then
                             If TerminalZahlungStart() = False Then
 
-                                Logging.Info(Logging.LibrasModul.EasyZVT, String.Format("EC Karten zahlung fehlerhaft (BelegNr={0}) -> Zahlung wird abgebrochen", m_HauptForm.BelegNr.ToString()))
+                                Logging.Info(Logging.LibrasModul.POS, String.Format("EC Karten zahlung fehlerhaft (BelegNr={0}) -> Zahlung wird abgebrochen", m_HauptForm.BelegNr.ToString()))
                                 ZahlungAbbrechen()
                             Else
 
@@ -484,8 +483,8 @@ Public Class clsUIKassieren
                                             ' EC.
                                             Case "5", "2"
                                                 If Not m_ZahlungsArt = eZahlungsArten.EC Then
-                                                    If EvrovanWpfMsgBox.Show("clsUIKassieren", "Zahlart weicht ab", "Achtung: Die gewählte Zahlungsart (" & (CType(ZahlungsArt, eZahlungsArten)).ToString() & ") weicht von dem Kartentyp (EC) ab. Soll die Zahlungsart auf EC gewechselt werden?", "Zahlart wechseln?", "Zahlart auf EC wechseln", "Zahlart " & (CType(ZahlungsArt, eZahlungsArten)).ToString() & " beibehalten", EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.Alle, EvrovanWpfMsgBox.FocusedButton.Erste) = MsgBoxResult.Yes Then
-                                                        Logging.Info(Logging.LibrasModul.EasyZVT, String.Format("EC Karten zahlung gelaufen - Kartentypprüfung aktiv - Zahlungsartwechsel von {0} auf {1} wird gestartet (BelegNr={2})", CType(ZahlungsArt, eZahlungsArten).ToString(), CType(eZahlungsArten.EC, eZahlungsArten).ToString(), m_HauptForm.BelegNr.ToString()))
+                                                    If EvrovanWpfMsgBox.Show("clsUIKassieren", "Zahlart weicht ab", "Achtung: Die gewählte Zahlungsart (" & (CType(ZahlungsArt, eZahlungsArten)).ToString() & ") weicht von dem Kartentyp (EC) ab. Soll die Zahlungsart auf EC gewechselt werden?", "Zahlart wechseln?", "Zahlart auf EC wechseln", "Zahlart " & (CType(ZahlungsArt, eZahlungsArten)).ToString() & " beibehalten", EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.AlleArbeitsplätze, EvrovanWpfMsgBox.FocusedButton.Button1) = MsgBoxResult.Yes Then
+                                                        Logging.Info(Logging.LibrasModul.POS, String.Format("EC Karten zahlung gelaufen - Kartentypprüfung aktiv - Zahlungsartwechsel von {0} auf {1} wird gestartet (BelegNr={2})", CType(ZahlungsArt, eZahlungsArten).ToString(), CType(eZahlungsArten.EC, eZahlungsArten).ToString(), m_HauptForm.BelegNr.ToString()))
                                                         m_ZahlungsArt = eZahlungsArten.EC
                                                         ZahlungsArtGeändert(m_ZahlungsArt, True, True)
                                                         ZahlungSpeichern()
@@ -497,8 +496,8 @@ Public Class clsUIKassieren
                                             ' Maestro.
                                             Case "46"
                                                 If Not m_ZahlungsArt = eZahlungsArten.Maestro Then
-                                                    If EvrovanWpfMsgBox.Show("clsUIKassieren", "Zahlart weicht ab", "Achtung: Die gewählte Zahlungsart (" & (CType(ZahlungsArt, eZahlungsArten)).ToString() & ") weicht von dem Kartentyp (Maestro) ab. Soll die Zahlungsart auf Maestro gewechselt werden?", "Zahlart wechseln?", "Zahlart auf Maestro wechseln", "Zahlart " & (CType(ZahlungsArt, eZahlungsArten)).ToString() & " beibehalten", EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.Alle, EvrovanWpfMsgBox.FocusedButton.Erste) = MsgBoxResult.Yes Then
-                                                        Logging.Info(Logging.LibrasModul.EasyZVT, String.Format("EC Karten zahlung gelaufen - Kartentypprüfung aktiv - Zahlungsartwechsel von {0} auf {1} wird gestartet (BelegNr={2})", CType(ZahlungsArt, eZahlungsArten).ToString(), CType(eZahlungsArten.Maestro, eZahlungsArten).ToString(), m_HauptForm.BelegNr.ToString()))
+                                                    If EvrovanWpfMsgBox.Show("clsUIKassieren", "Zahlart weicht ab", "Achtung: Die gewählte Zahlungsart (" & (CType(ZahlungsArt, eZahlungsArten)).ToString() & ") weicht von dem Kartentyp (Maestro) ab. Soll die Zahlungsart auf Maestro gewechselt werden?", "Zahlart wechseln?", "Zahlart auf Maestro wechseln", "Zahlart " & (CType(ZahlungsArt, eZahlungsArten)).ToString() & " beibehalten", EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.AlleArbeitsplätze, EvrovanWpfMsgBox.FocusedButton.Button1) = MsgBoxResult.Yes Then
+                                                        Logging.Info(Logging.LibrasModul.POS, String.Format("EC Karten zahlung gelaufen - Kartentypprüfung aktiv - Zahlungsartwechsel von {0} auf {1} wird gestartet (BelegNr={2})", CType(ZahlungsArt, eZahlungsArten).ToString(), CType(eZahlungsArten.Maestro, eZahlungsArten).ToString(), m_HauptForm.BelegNr.ToString()))
                                                         m_ZahlungsArt = eZahlungsArten.Maestro
                                                         ZahlungsArtGeändert(m_ZahlungsArt, True, True)
                                                         ZahlungSpeichern()
@@ -510,8 +509,8 @@ Public Class clsUIKassieren
                                             ' credit cards.
                                             Case "6", "10", "11", "12", "13", "8"
                                                 If Not m_ZahlungsArt = eZahlungsArten.Kredit Then
-                                                    If EvrovanWpfMsgBox.Show("clsUIKassieren", "Zahlart weicht ab", "Achtung: Die gewählte Zahlungsart (" & (CType(ZahlungsArt, eZahlungsArten)).ToString() & ") weicht von dem Kartentyp (Kreditkarte - " & objEasyZVT.KartenTypText & ") ab. Soll die Zahlungsart auf Kreditkarte gewechselt werden?", "Zahlart wechseln?", "Zahlart auf Kreditkarte wechseln", "Zahlart " & (CType(ZahlungsArt, eZahlungsArten)).ToString() & " beibehalten", EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.Alle, EvrovanWpfMsgBox.FocusedButton.Erste) = MsgBoxResult.Yes Then
-                                                        Logging.Info(Logging.LibrasModul.EasyZVT, String.Format("EC Karten zahlung gelaufen - Kartentypprüfung aktiv - Zahlungsartwechsel von {0} auf {1} wird gestartet (BelegNr={2})", CType(ZahlungsArt, eZahlungsArten).ToString(), CType(eZahlungsArten.Kredit, eZahlungsArten).ToString(), m_HauptForm.BelegNr.ToString()))
+                                                    If EvrovanWpfMsgBox.Show("clsUIKassieren", "Zahlart weicht ab", "Achtung: Die gewählte Zahlungsart (" & (CType(ZahlungsArt, eZahlungsArten)).ToString() & ") weicht von dem Kartentyp (Kreditkarte - " & objEasyZVT.KartenTypText & ") ab. Soll die Zahlungsart auf Kreditkarte gewechselt werden?", "Zahlart wechseln?", "Zahlart auf Kreditkarte wechseln", "Zahlart " & (CType(ZahlungsArt, eZahlungsArten)).ToString() & " beibehalten", EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.AlleArbeitsplätze, EvrovanWpfMsgBox.FocusedButton.Button1) = MsgBoxResult.Yes Then
+                                                        Logging.Info(Logging.LibrasModul.POS, String.Format("EC Karten zahlung gelaufen - Kartentypprüfung aktiv - Zahlungsartwechsel von {0} auf {1} wird gestartet (BelegNr={2})", CType(ZahlungsArt, eZahlungsArten).ToString(), CType(eZahlungsArten.Kredit, eZahlungsArten).ToString(), m_HauptForm.BelegNr.ToString()))
                                                         m_ZahlungsArt = eZahlungsArten.Kredit
                                                         ZahlungsArtGeändert(m_ZahlungsArt, True, True)
                                                         ZahlungSpeichern()
@@ -670,7 +669,7 @@ Public Class clsUIKassieren
             ' Marks the payment closed and opens the drawer; the finish itself runs in
             ' doF_Tasten_Form.
             KassierenIstAbgeschlossen = True
-            If globalVorgaben.ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.clsUIKassieren, "Abschluss Kassenvorgang Key " & e.Key & " - SystemKey " & e.SystemKey, ProgLog.Wichtigkeit.Info)
+            If globalVorgaben.ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Abschluss Kassenvorgang Key " & e.Key & " - SystemKey " & e.SystemKey, ProgLog.Wichtigkeit.unkritisch)
             checkKasseAuf()
 
 
@@ -745,7 +744,7 @@ Public Class clsUIKassieren
             Return False
         End If
 
-        Dim objret = EvrovanMsgBox.Show("Der Zahlungsbetrag reicht nicht aus. Möchten Sie eine zusätzliche Zahlungsart erfassen", EvrovanMsgBoxStyle.YesNo, "Zusätzliche Zahlung", "Betrag korrigieren", "Zahlung reicht nicht aus")
+        Dim objret = EvrovanMsgBox.Show("Der Zahlungsbetrag reicht nicht aus. Möchten Sie eine zusätzliche Zahlungsart erfassen", EvrovanMsgBoxStyle.ButtonYesNo, "Zusätzliche Zahlung", "Betrag korrigieren", "Zahlung reicht nicht aus")
         If (objret = MsgBoxResult.Yes) Then
             BelegFertig = False
             KassierenIstAbgeschlossen = False
@@ -1229,7 +1228,7 @@ Public Class clsUIKassieren
             ' With several vouchers and NeuerGSBeiRest off, the cashier picks the voucher that
             ' receives the remainder, and the payment panel is hidden meanwhile.
             If MehrereGSVorhanden = True AndAlso globalVorgaben.NeuerGSBeiRest = False Then
-                EvrovanMsgBox.Show("Bitte wählen sie den Gutschein, auf welchen der Restbetrag gutgeschrieben werden soll", EvrovanMsgBoxStyle.Information, "OK", "", "Kasse", "Kassieren_MehrereGS", "Mehrere Gutscheine im Vorgang")
+                EvrovanMsgBox.Show("Bitte wählen sie den Gutschein, auf welchen der Restbetrag gutgeschrieben werden soll", EvrovanMsgBoxStyle.PictureInformation, "OK", "", "Kasse", "Kassieren_MehrereGS", "Mehrere Gutscheine im Vorgang")
 
                 m_HauptForm.objGutschein_Vorgang_Gefunden.Gutschein_Vorgang_Gefunden_Visibility = Visibility.Visible
                 m_HauptForm.objGutschein_Vorgang_Gefunden.GefundeneGutscheinAnzeigen()
@@ -1464,7 +1463,7 @@ Public Class clsUIKassieren
 
             ' Prints the receipt straight after the card payment.
             If globalVorgaben.BonDruckNachEC = True Then
-                Logging.Info(Logging.LibrasModul.EasyZVT, String.Format("EC Karten zahlung gelaufen -> BonDruckNachEC aktiv -> Bondruck wird ausgeführt (BelegNr={0})", m_HauptForm.BelegNr.ToString()))
+                Logging.Info(Logging.LibrasModul.POS, String.Format("EC Karten zahlung gelaufen -> BonDruckNachEC aktiv -> Bondruck wird ausgeführt (BelegNr={0})", m_HauptForm.BelegNr.ToString()))
                 ExeccmdFertig_MitBon()
             End If
 
@@ -1560,7 +1559,7 @@ Public Class clsUIKassieren
         Else
             If m_HauptForm.KassenModus = clsUiKasseMain.eModus.Kassieren Then
 
-                If EvrovanMsgBox.Show("Soll der aktuelle Vorgang in eine Rechnung gewandelt werden", EvrovanMsgBoxStyle.Question, "In Rechnung wandeln", "Abbrechen", "Kasse", "VorgangInRechnung", "Kassenvorgang wandeln") = MsgBoxResult.Yes Then
+                If EvrovanMsgBox.Show("Soll der aktuelle Vorgang in eine Rechnung gewandelt werden", EvrovanMsgBoxStyle.PictureExclamation, "In Rechnung wandeln", "Abbrechen", "Kasse", "VorgangInRechnung", "Kassenvorgang wandeln") = MsgBoxResult.Yes Then
 
                     ' Writes GoBD data for the payments before the process leaves the till.
                     If Rows IsNot Nothing Then Rows.GoBD_Daten_Schreiben()
@@ -1641,7 +1640,7 @@ Public Class clsUIKassieren
                     Return False
                 End If
 
-                If EvrovanMsgBox.Show("Soll der aktuelle Vorgang in einen Lieferschein gewandelt werden", EvrovanMsgBoxStyle.Question, "In LS wandeln", "Abbrechen", "Kasse", "VorgangInLS", "Kassenvorgang wandeln") = MsgBoxResult.Yes Then
+                If EvrovanMsgBox.Show("Soll der aktuelle Vorgang in einen Lieferschein gewandelt werden", EvrovanMsgBoxStyle.PictureExclamation, "In LS wandeln", "Abbrechen", "Kasse", "VorgangInLS", "Kassenvorgang wandeln") = MsgBoxResult.Yes Then
 
                     If Rows IsNot Nothing Then Rows.GoBD_Daten_Schreiben()
 
@@ -1788,7 +1787,7 @@ Public Class clsUIKassieren
                 If Rows.MehrereZahlungenVorhanden = True Then
                     ' The second button is focused, so Enter means "no"; "no" deletes all payments
                     ' of the receipt.
-                    If EvrovanWpfMsgBox.Show("Kasse", "Mehrere Zahlungen Warnung", "Mehrer Zahlungen beim aktuellen Vorgang erkannt.", "Mehrere Zahlungen in Vorgang", "JA - Vorgang hat mehrer Zahlungen", "NEIN -Zahlungen stornieren und neu erfassen", EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.Keine, EvrovanWpfMsgBox.FocusedButton.Zweite) = MsgBoxResult.Yes Then
+                    If EvrovanWpfMsgBox.Show("Kasse", "Mehrere Zahlungen Warnung", "Mehrer Zahlungen beim aktuellen Vorgang erkannt.", "Mehrere Zahlungen in Vorgang", "JA - Vorgang hat mehrer Zahlungen", "NEIN -Zahlungen stornieren und neu erfassen", EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.KeineSpeichermöglichkeit, EvrovanWpfMsgBox.FocusedButton.Button2) = MsgBoxResult.Yes Then
 
                     Else
                         ZahlungAbbrechen()
@@ -1858,7 +1857,7 @@ Public Class clsUIKassieren
         TagsUmsatzSchreiben()
 
         ' The till is reset only when printing returned True.
-        If BelegDrucken(Daten.Bon.DruckArt.Standard, False, True) Then
+        If BelegDrucken(Daten.Bon.DruckArt.Drucken, False, True) Then
             toDoKassierenFertig()
         End If
     End Sub
@@ -2053,7 +2052,7 @@ Public Class clsUIKassieren
 
         TagsUmsatzSchreiben()
 
-        If BelegDrucken(Daten.Bon.DruckArt.Standard, False, False, AdresseDrucken) Then
+        If BelegDrucken(Daten.Bon.DruckArt.Drucken, False, False, AdresseDrucken) Then
             toDoKassierenFertig()
         End If
     End Sub
@@ -2082,8 +2081,8 @@ Public Class clsUIKassieren
 
         ' The second button is focused; choosing it ("No") prints despite the warning.
         If (globalVorgaben.BonIstPflicht = True) Then
-            If (EvrovanWpfMsgBox.Show(Nothing, Nothing, "Achtung - Die Bonsausgabe ist gesetzlich vorgegeben", "Belegausgabepflicht", "Ohne Bonausgabe weiter", "Bon ausgeben", EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.Keine, EvrovanWpfMsgBox.FocusedButton.Zweite) = MsgBoxResult.No) Then
-                BelegDrucken(Daten.Bon.DruckArt.Standard, False, , AdresseDrucken)
+            If (EvrovanWpfMsgBox.Show(Nothing, Nothing, "Achtung - Die Bonsausgabe ist gesetzlich vorgegeben", "Belegausgabepflicht", "Ohne Bonausgabe weiter", "Bon ausgeben", EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.KeineSpeichermöglichkeit, EvrovanWpfMsgBox.FocusedButton.Button2) = MsgBoxResult.No) Then
+                BelegDrucken(Daten.Bon.DruckArt.Drucken, False, , AdresseDrucken)
             End If
 
         End If
@@ -2109,7 +2108,7 @@ Public Class clsUIKassieren
 
         TagsUmsatzSchreiben()
 
-        If BelegDrucken(Daten.Bon.DruckArt.Standard, True) Then
+        If BelegDrucken(Daten.Bon.DruckArt.Drucken, True) Then
             toDoKassierenFertig()
         End If
 
@@ -2213,7 +2212,7 @@ Public Class clsUIKassieren
         If Rows.AnzahlZahlungenEinesBelegs() = 0 Then
             EvrovanWpfMsgBox.Show("Kasse", "Kassieren Keine Zahlung", "Es sind keine Zahlungen vorhanden. Kassiervorgang muss wiederholt werden", "Keine Zahlung gespeichert", "OK")
 
-            If globalVorgaben.ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.clsUIKassieren, "Kasse: " & m_HauptForm.KassenNr.ToString() & ";BelegNr:" & m_HauptForm.BelegNr.ToString() & "; Keine Zahlung gefunden", ProgLog.Wichtigkeit.Warnung)
+            If globalVorgaben.ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Kasse: " & m_HauptForm.KassenNr.ToString() & ";BelegNr:" & m_HauptForm.BelegNr.ToString() & "; Keine Zahlung gefunden", ProgLog.Wichtigkeit.kritisch)
             ZahlungAbbrechen()
             Return False
         End If
@@ -2269,7 +2268,7 @@ Public Class clsUIKassieren
         Else
 
 
-            Logging.Info(Logging.LibrasModul.EasyZVT, String.Format("EasyZVT: EC Karten zahlung gelaufen -> Ergebnis={0} (BelegNr={1})", objEasyZVT.Ergebnis, m_HauptForm.BelegNr.ToString()))
+            Logging.Info(Logging.LibrasModul.POS, String.Format("EasyZVT: EC Karten zahlung gelaufen -> Ergebnis={0} (BelegNr={1})", objEasyZVT.Ergebnis, m_HauptForm.BelegNr.ToString()))
             ' An empty result counts as success.
             If UtilInt.NumLeer(objEasyZVT.Ergebnis) Then
                 lret = True
@@ -2277,18 +2276,18 @@ Public Class clsUIKassieren
                 ' For this result the log text says there was no answer; the cashier can still
                 ' accept it as paid and enter the amount by hand, or cancel.
                 If EvrovanWpfMsgBox.Show(Nothing, Nothing, "Der Vorgang wurde nicht korrekt ausgeführt", "Zahlung per Terminal wurde abgebrochen", "Betrag manuell eingeben", "Änderung der Zahlungsart") = MsgBoxResult.Yes Then
-                    ProgLog.Anlegen(ProgLog.EvrovanModul.clsUIKassieren, "EasyZVT: Benutzer hat den Vorgang abgebrochen, da keine Rückmeldung. Betrag wird per Hand eingegeben")
+                    ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "EasyZVT: Benutzer hat den Vorgang abgebrochen, da keine Rückmeldung. Betrag wird per Hand eingegeben")
                     lret = True
 
                 Else
                     ' Abbruch der Zahlung
                     lret = False
-                    ProgLog.Anlegen(ProgLog.EvrovanModul.clsUIKassieren, "EasyZVT: Benutzer hat den Vorgang abgebrochen, da keine Rückmeldung.")
+                    ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "EasyZVT: Benutzer hat den Vorgang abgebrochen, da keine Rückmeldung.")
                 End If
             Else
                 ' Any other result shows the terminal's text and returns False.
                 EvrovanWpfMsgBox.Show(Nothing, Nothing, objEasyZVT.ErgebnisText, "Rückmeldung Terminal", "OK")
-                Logging.Info(Logging.LibrasModul.EasyZVT, String.Format("EasyZVT: EC Karten zahlung Fehlerhaft -> Ergebnis={0} (BelegNr={1})", objEasyZVT.ErgebnisText, m_HauptForm.BelegNr.ToString()))
+                Logging.Info(Logging.LibrasModul.POS, String.Format("EasyZVT: EC Karten zahlung Fehlerhaft -> Ergebnis={0} (BelegNr={1})", objEasyZVT.ErgebnisText, m_HauptForm.BelegNr.ToString()))
 
             End If
 
@@ -2352,7 +2351,7 @@ Public Class clsUIKassieren
             Dim ZahlungSumme As Double = Rows.Get_GesamtZahlungEinesBeleges()
             ' Only logged; exact Double equality, so any difference in the last digits also logs.
             If Not (m_HauptForm.objPositionen.Rows.Get_BelegSumme() = Rows.Get_GesamtZahlungEinesBeleges()) Then
-                ProgLog.Anlegen(ProgLog.EvrovanModul.clsUIKassieren, "Kasse:" & m_HauptForm.KassenNr.ToString() & ";BelegNr:" & m_HauptForm.BelegNr.ToString() & ";Belegsumme:" & BelegSumme.ToString() & ";Zahlungsumme:" & ZahlungSumme.ToString() & ";", ProgLog.Wichtigkeit.Warnung)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Kasse:" & m_HauptForm.KassenNr.ToString() & ";BelegNr:" & m_HauptForm.BelegNr.ToString() & ";Belegsumme:" & BelegSumme.ToString() & ";Zahlungsumme:" & ZahlungSumme.ToString() & ";", ProgLog.Wichtigkeit.kritisch)
 
                 If Basis.App.IsDebug() Then
                     EvrovanWpfMsgBox.Show("Kasse", "Debug: Kassieren Zahlung unterschiedlich bei GS normal", "Die Zahlungen weichen von der Belegsumme ab", "Zahlung unterschiedlich", "OK")
@@ -2387,7 +2386,7 @@ Public Class clsUIKassieren
 
                 intReservierungsAnzahl = 0
                 If AnzahlungsRestwert > 0 Then
-                    If EvrovanWpfMsgBox.ShowSimple("Im Aktuellen Beleg befinden sich Anzahlungen mit einem Restwert von: " & AnzahlungsRestwert.ToString, "Restwert bei Anzahlungen", "Anzahlung stornieren und auszahlen", "Anzahlung weiterführen", EvrovanWpfMsgBox.FocusedButton.Zweite) = MsgBoxResult.Yes Then
+                    If EvrovanWpfMsgBox.ShowSimple("Im Aktuellen Beleg befinden sich Anzahlungen mit einem Restwert von: " & AnzahlungsRestwert.ToString, "Restwert bei Anzahlungen", "Anzahlung stornieren und auszahlen", "Anzahlung weiterführen", EvrovanWpfMsgBox.FocusedButton.Button2) = MsgBoxResult.Yes Then
                         For Each objResInAnzahlung As Quatero.Kasse.Daten.clsDaten_Vorgänge.OffenReservierungen In m_HauptForm.objPositionen.Rows.AnzahlungenMitRest
 
                             If UtilInt.NZ(objResInAnzahlung.AnzahlTitel) > 1 Then
@@ -2398,7 +2397,7 @@ Public Class clsUIKassieren
                                 ' If not every title still has an open reservation, the cashier
                                 ' confirms cancelling this deposit.
                                 If Not (intReservierungsAnzahl = objResInAnzahlung.AnzahlTitel) Then
-                                    bolStornieren = (EvrovanWpfMsgBox.ShowSimple("Es sind noch " & intReservierungsAnzahl.ToString() & " offene Reservierungen in dem Vorgang vorhanden", "Restwert bei Anzahlungen", "Anzahlung stornieren und auszahlen", "Anzahlung weiterführen", EvrovanWpfMsgBox.FocusedButton.Zweite) = MsgBoxResult.Yes)
+                                    bolStornieren = (EvrovanWpfMsgBox.ShowSimple("Es sind noch " & intReservierungsAnzahl.ToString() & " offene Reservierungen in dem Vorgang vorhanden", "Restwert bei Anzahlungen", "Anzahlung stornieren und auszahlen", "Anzahlung weiterführen", EvrovanWpfMsgBox.FocusedButton.Button2) = MsgBoxResult.Yes)
                                 Else
                                     bolStornieren = True
 
@@ -2418,7 +2417,7 @@ Public Class clsUIKassieren
                                 ' BelegNr now points to the cancellation receipt, so it is printed
                                 ' and also ends up as LetzteBelegNr.
                                 m_HauptForm.BelegNr = objAnz.BelegNr
-                                BelegDrucken(Daten.Bon.DruckArt.Standard, False)
+                                BelegDrucken(Daten.Bon.DruckArt.Drucken, False)
                             End If
                         Next
                     End If
@@ -2466,7 +2465,7 @@ Public Class clsUIKassieren
                     ' itself kept.
                     If (dtmGefunden And rgGefunden) And rueckGefunden Then
                         If n > 1 Then
-                            ProgLog.Anlegen(ProgLog.EvrovanModul.clsUIKassieren, "Fehlerhafte Zahlung gelöscht: KassenNr=" & m_HauptForm.KassenNr & " AND BelegNr=" & m_HauptForm.BelegNr & " AND LfdNr=" & objZeile("LfdNr"))
+                            ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Fehlerhafte Zahlung gelöscht: KassenNr=" & m_HauptForm.KassenNr & " AND BelegNr=" & m_HauptForm.BelegNr & " AND LfdNr=" & objZeile("LfdNr"))
                             SqlConnector.RunSql("DELETE From KassenZahlungen WHERE KassenNr=" & m_HauptForm.KassenNr & " AND BelegNr=" & m_HauptForm.BelegNr & " AND LfdNr=" & objZeile("LfdNr"))
 
                         End If

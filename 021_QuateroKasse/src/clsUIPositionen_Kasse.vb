@@ -3,7 +3,6 @@ Imports System.Windows.Input
 Imports Quatero.Kasse.Daten
 Imports Quatero.Basis
 Imports Quatero.Basis.Vorgaben
-Imports Quatero.Basis
 Imports Quatero.Basis.Datentypen
 Imports VB = Microsoft.VisualBasic
 Imports Belletra.Artikel.Allgemein

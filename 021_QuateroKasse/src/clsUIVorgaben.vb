@@ -328,7 +328,7 @@ Public Class clsUIVorgaben
 
             objDruckengineForm.OpenDesign(lorreZo.RegistrierteDruckvorlagen.DruckFormnummern.Abschluss_Formular, 1)
         Else
-            EvrovanMsgBox.Show("Password nicht korrekt, Aktion wird abgebrochen", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Password nicht korrekt, Aktion wird abgebrochen", EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
     End Sub
 

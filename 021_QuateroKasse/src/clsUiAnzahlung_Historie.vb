@@ -187,7 +187,7 @@ Public Class clsUiAnzahlung_Historie
     Private Sub ExecDoAdresseSuchen(Optional NurAdresseSuchen As Boolean = False)
         ' Suchevcontrol zum suchen anzeigen
         adr = New Adresse()
-        adr = Adresse.Suchen(AdrGruppe.Kunden)
+        adr = Adresse.Suchen(AdrGruppe.Kunde)
         ' With NurAdresseSuchen the found customer is kept only in adr, and the list filter stays
         ' as it is.
         If adr IsNot Nothing AndAlso Not NurAdresseSuchen Then
@@ -352,7 +352,7 @@ Public Class clsUiAnzahlung_Historie
             ' Printing errors are shown and swallowed, so the cancellation still goes on to the
             ' drawer and the refresh.
             Dim m_Bon As Bon = New Bon(KassenNr, BelegNr, False, False, False)
-            m_Bon.Drucken(Bon.DruckArt.Normal, Nothing, "")
+            m_Bon.Drucken(Bon.DruckArt.Drucken, Nothing, "")
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
@@ -360,7 +360,7 @@ Public Class clsUiAnzahlung_Historie
 
     Private Sub ExecDoAnzahlungLoeschen()
         If IsStringLeer(AktReservierungsNummer) Then Exit Sub
-        If EvrovanMsgBox.Show(VorgabenVerwalten.globalVorgaben.AnzahlungBonText & " :" & AktReservierungsNummer, EvrovanMsgBoxStyle.Question + EvrovanMsgBoxStyle.YesNo, "Stornieren", "Abbrechen", "Storno") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show(VorgabenVerwalten.globalVorgaben.AnzahlungBonText & " :" & AktReservierungsNummer, EvrovanMsgBoxStyle.PictureExclamation + EvrovanMsgBoxStyle.ButtonYesNo, "Stornieren", "Abbrechen", "Storno") = EvrovanMsgBoxResult.EvrovanYes Then
 
             Dim Anz As New clsDaten_Anzahlungen
             Anz.Reservierungsnummer = AktReservierungsNummer

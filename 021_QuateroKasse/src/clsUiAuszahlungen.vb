@@ -379,7 +379,7 @@ Public Class clsUiAuszahlungen
     Private Sub Drucken()
         Try
             Dim objBon As Bon = New Bon(m_Hauptform.KassenNr, BelegNr, False, False, False)
-            objBon.Drucken(Bon.DruckArt.Normal, Nothing, "")
+            objBon.Drucken(Bon.DruckArt.Drucken, Nothing, "")
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
@@ -427,7 +427,7 @@ Public Class clsUiAuszahlungen
             frm.Close()
         ElseIf (e.Key = Windows.Input.Key.Enter) Or (e.Key = Windows.Input.Key.Tab) Then
             ' Buchen
-            If Basis.Forms.EvrovanMsgBox.Show("Auszahlung", Basis.Forms.EvrovanMsgBoxStyle.YesNo, "Buchen", "Abbrechen", "Auszahlung in Kasse") = Basis.Forms.EvrovanMsgBoxResult.Yes Then
+            If Basis.Forms.EvrovanMsgBox.Show("Auszahlung", Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Buchen", "Abbrechen", "Auszahlung in Kasse") = Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
 
 
                 ' Focus moves to the cashier box first, so a missing-cashier prompt lands

@@ -240,8 +240,8 @@ Public Class clsUiEinzahlungen
             BtnOKFocus = True
             ' Only Yes books and closes; any other answer leaves the dialog open with the amount
             ' kept.
-            Select Case EvrovanMsgBox.Show("Einzahlung", EvrovanMsgBoxStyle.YesNo, "Buchen", "Abbrechen", "Einzahlung in Kasse")
-                Case EvrovanMsgBoxResult.Yes
+            Select Case EvrovanMsgBox.Show("Einzahlung", EvrovanMsgBoxStyle.ButtonYesNo, "Buchen", "Abbrechen", "Einzahlung in Kasse")
+                Case EvrovanMsgBoxResult.EvrovanYes
                     toDoKassierenFertig(False)
                     frm.Close()
             End Select
@@ -317,7 +317,7 @@ Public Class clsUiEinzahlungen
     ''' </summary>
     Private Sub Drucken(BelegNr As Integer)
         Dim Bon As New Quatero.Kasse.Daten.Bon(m_Hauptform.KassenNr, BelegNr)
-        Bon.Drucken(Daten.Bon.DruckArt.Normal, Nothing, "")
+        Bon.Drucken(Daten.Bon.DruckArt.Drucken, Nothing, "")
     End Sub
 #End Region
 

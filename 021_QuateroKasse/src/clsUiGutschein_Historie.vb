@@ -192,7 +192,7 @@ Public Class clsUiGutschein_Historie
     ''' </summary>
     Private Sub ExecDoAdresseSuchen(Optional NurAdresseSuchen As Boolean = False)
         adr = New Adresse
-        adr = Adresse.Suchen(AdrGruppe.Kunden)
+        adr = Adresse.Suchen(AdrGruppe.Kunde)
         If Not adr Is Nothing Then
             If NurAdresseSuchen = True Then
                 Return
@@ -265,14 +265,14 @@ Public Class clsUiGutschein_Historie
                 End If
                 If LibVariablesMain.Filialmodul_Gutschein_Offline = True Then
                     SqlConnector.RunSql("UPDATE Kasse_Gutschriften Set Erledigt=1,Bemerkung='" & strBem & "',Eingelöst_Am= cast('" & Now.ToString() & "' as DateTime) WHERE Kasse_Gutschriften.GutschriftNr=" & CLng(GSNummer))
-                    ProgLog.Anlegen(ProgLog.EvrovanModul.Gutschein, "Gutschein auf erledigt: " & GSNummer, ProgLog.Wichtigkeit.Important)
+                    ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Gutschein auf erledigt: " & GSNummer, ProgLog.Wichtigkeit.kritisch)
                 Else
                     ' Outside offline mode the central voucher service is updated first. The local
                     ' row changes only when that update returns True. Otherwise only an error
                     ' message is shown and the local state stays as it was.
                     If Belletra.Basis.GutscheinOnline.Update(GutscheinVonFilialNr, GSNummer, GSBetrag, True, Bemerkung:=strBem) = True Then
                         SqlConnector.RunSql("UPDATE Kasse_Gutschriften Set Erledigt=1,Bemerkung='" & strBem & "',Eingelöst_Am= cast('" & Now.ToString() & "' as DateTime) WHERE Kasse_Gutschriften.GutschriftNr=" & CLng(GSNummer) & " AND Kasse_Gutschriften.Filiale=" & GutscheinVonFilialNr)
-                        ProgLog.Anlegen(ProgLog.EvrovanModul.Gutschein, "Gutschein auf erledigt: " & GSNummer, ProgLog.Wichtigkeit.Important)
+                        ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Gutschein auf erledigt: " & GSNummer, ProgLog.Wichtigkeit.kritisch)
                     Else
                         EvrovanWpfMsgBox.Show("clsUiGutschein_Historie", "Gutschein bearbeiten", "Gutschein konnte nicht aktualisiert werden.", "Fehler beim bearbeiten des Gutscheins")
                     End If
@@ -285,12 +285,12 @@ Public Class clsUiGutschein_Historie
 
                 If LibVariablesMain.Filialmodul_Gutschein_Offline Then
                     SqlConnector.RunSql("UPDATE Kasse_Gutschriften Set Erledigt=0 WHERE Kasse_Gutschriften.GutschriftNr=" & CLng(GSNummer))
-                    ProgLog.Anlegen(ProgLog.EvrovanModul.Gutschein, "Gutschein auf nicht erledigt: " & GSNummer, ProgLog.Wichtigkeit.Important)
+                    ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Gutschein auf nicht erledigt: " & GSNummer, ProgLog.Wichtigkeit.kritisch)
                 Else
 
                     If Belletra.Basis.GutscheinOnline.Update(GutscheinVonFilialNr, GSNummer, GSBetrag, Erledigt:=False, Eingelöst:=False, Bemerkung:="") = True Then
                         SqlConnector.RunSql("UPDATE Kasse_Gutschriften Set Erledigt=0 WHERE Kasse_Gutschriften.GutschriftNr=" & CLng(GSNummer))
-                        ProgLog.Anlegen(ProgLog.EvrovanModul.Gutschein, "Gutschein auf nicht erledigt: " & GSNummer, ProgLog.Wichtigkeit.Important)
+                        ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Gutschein auf nicht erledigt: " & GSNummer, ProgLog.Wichtigkeit.kritisch)
                     Else
                         EvrovanWpfMsgBox.Show("clsUiGutschein_Historie", "Gutschein bearbeiten", "Gutschein konnte nicht aktualisiert werden.", "Fehler beim bearbeiten des Gutscheins")
                     End If
@@ -317,7 +317,7 @@ Public Class clsUiGutschein_Historie
             ExecDoAdresseSuchen(True)
 
             If Not adr Is Nothing Then
-                ProgLog.Anlegen(ProgLog.EvrovanModul.Gutschein, "Gutschein auf Konto einzahlen: " & GSNummer, ProgLog.Wichtigkeit.Important)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Gutschein auf Konto einzahlen: " & GSNummer, ProgLog.Wichtigkeit.kritisch)
                 If DiverseFunktionen.GutscheinAufKundenKontoBuchen(adr.Nummer, adr.Gruppe, GSBetrag) Then
                     AktuellenGSAufErledigt(True)
                 End If

@@ -19,7 +19,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal value As clsUIArtikelSchnellZugriff)
             m_objArtikelSchnellZugriff = value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("objArtikelSchnellZugriff"))
+            PropertyChanged("objArtikelSchnellZugriff")
         End Set
     End Property
     Public Property objArtikelGefunden() As clsUIGefundeneArtikelAnzeigen
@@ -31,7 +31,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal value As clsUIGefundeneArtikelAnzeigen)
             m_objArtikelGefunden = value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("objArtikelGefunden"))
+            PropertyChanged("objArtikelGefunden")
         End Set
     End Property
 
@@ -44,7 +44,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal value As clsUILieferschein_Anzeige_Klein)
             m_objLieferscheinGefunden = value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("objLieferscheinGefunden"))
+            PropertyChanged("objLieferscheinGefunden")
         End Set
     End Property
 
@@ -57,7 +57,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal value As clsUIRechnung_Anzeige_Klein)
             m_objRechnungGefunden = value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("objRechnungGefunden"))
+            PropertyChanged("objRechnungGefunden")
         End Set
     End Property
 
@@ -71,7 +71,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal value As clsUIAnzahlung_Anzeige_Klein)
             m_objAnzahlungGefunden = value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("objAnzahlungGefunden"))
+            PropertyChanged("objAnzahlungGefunden")
         End Set
     End Property
     Public Property objGutschein_Vorgang_Gefunden() As clsUIGutschein_ImVorgang_Anzeige_Klein
@@ -83,7 +83,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal value As clsUIGutschein_ImVorgang_Anzeige_Klein)
             m_objGutschein_Vorgang_Gefunden = value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("objGutschein_Vorgang_Gefunden"))
+            PropertyChanged("objGutschein_Vorgang_Gefunden")
         End Set
     End Property
 
@@ -96,7 +96,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal value As clsUIGutschein_Anzeige_Klein)
             m_objGutscheinGefunden = value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("objGutscheinGefunden"))
+            PropertyChanged("objGutscheinGefunden")
         End Set
     End Property
     Public Property objAnzahlung_Anlegen() As clsUIAnzahlung_Anlegen
@@ -108,7 +108,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal value As clsUIAnzahlung_Anlegen)
             m_objAnzahlung_Anlegen = value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("objAnzahlung_Anlegen"))
+            PropertyChanged("objAnzahlung_Anlegen")
         End Set
     End Property
 
@@ -122,7 +122,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal value As clsUIOffen_KundenReservierungen)
             m_objOffeneReservierungenGefunden = value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("objOffeneReservierungenGefunden"))
+            PropertyChanged("objOffeneReservierungenGefunden")
         End Set
     End Property
 
@@ -135,7 +135,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal value As clsUIReservierungen_SuchAnzeige_Klein)
             m_objReservierungenGefunden = value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("objReservierungenGefunden"))
+            PropertyChanged("objReservierungenGefunden")
         End Set
     End Property
 
@@ -185,7 +185,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal value As clsUIGutscheine_Anlegen)
             m_objGutscheine_Anlegen = value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("objGutscheine_Anlegen"))
+            PropertyChanged("objGutscheine_Anlegen")
         End Set
     End Property
 
@@ -198,7 +198,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal value As clsUiAuszahlungen)
             m_objAuszahlung = value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("objAuszahlung"))
+            PropertyChanged("objAuszahlung")
         End Set
     End Property
 
@@ -211,7 +211,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal value As clsUiEinzahlungen)
             m_objEinzahlung = value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("objEinzahlung"))
+            PropertyChanged("objEinzahlung")
         End Set
     End Property
 
@@ -224,7 +224,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal value As clsUIReservierungAnzeigeOhneAbholschein)
             m_objReservierungsAuswahl_OhneAbholschein = value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("objReservierungsAuswahl_OhneAbholschein"))
+            PropertyChanged("objReservierungsAuswahl_OhneAbholschein")
         End Set
     End Property
 
@@ -237,7 +237,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal value As clsUIPositionen_Kasse)
             m_objPositionen = value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("objPositionen"))
+            PropertyChanged("objPositionen")
         End Set
     End Property
 
@@ -300,7 +300,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As System.Windows.Visibility)
             m_Tools_ZahlungsArtAendernVisibility = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("Tools_ZahlungsArtAendernVisibility"))
+            PropertyChanged("Tools_ZahlungsArtAendernVisibility")
         End Set
     End Property
     Public Property Artikel_DetailsAnzeigenVisibility() As System.Windows.Visibility
@@ -309,7 +309,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As System.Windows.Visibility)
             m_Artikel_DetailsAnzeigenVisibility = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("Artikel_DetailsAnzeigenVisibility"))
+            PropertyChanged("Artikel_DetailsAnzeigenVisibility")
         End Set
     End Property
 
@@ -320,7 +320,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As System.Windows.Visibility)
             m_btnManuellerArtikel_Sichtbar = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("btnManuellerArtikel_Sichtbar"))
+            PropertyChanged("btnManuellerArtikel_Sichtbar")
         End Set
     End Property
 
@@ -351,7 +351,7 @@ Partial Public Class clsUiKasseMain
             Else
                 btnManuellerArtikel_Sichtbar = AnzeigeAusblenden
             End If
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("Haupt_F_TastenVisibility"))
+            PropertyChanged("Haupt_F_TastenVisibility")
         End Set
     End Property
     Public Property Haupt_F_Tasten_99_Visibility() As System.Windows.Visibility
@@ -370,7 +370,7 @@ Partial Public Class clsUiKasseMain
                 m_Haupt_F_Tasten_99_Visibility = Value
             End If
 
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("Haupt_F_Tasten_99_Visibility"))
+            PropertyChanged("Haupt_F_Tasten_99_Visibility")
         End Set
     End Property
 
@@ -381,7 +381,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal value As System.Windows.Visibility)
             _PreisEingabe_GrossVisibility = value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("PreisEingabe_GrossVisibility"))
+            PropertyChanged("PreisEingabe_GrossVisibility")
             ' Only Visible disables the other controls. Hidden and Collapsed both re-enable them,
             ' and the notice is raised before that happens.
             If value = Windows.Visibility.Visible Then
@@ -398,7 +398,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal value As System.Windows.Visibility)
             _NachlassVisibility = value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("NachlassVisibility"))
+            PropertyChanged("NachlassVisibility")
             If value = Windows.Visibility.Visible Then
                 CtrlsAktivieren(False)
             Else
@@ -438,7 +438,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As System.Windows.Visibility)
             m_SuchenVisibility = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("SuchenVisibility"))
+            PropertyChanged("SuchenVisibility")
         End Set
     End Property
     ''' <summary>
@@ -460,7 +460,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As System.Windows.Visibility)
             m_ManArtikelVisibility = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("ManArtikelVisibility"))
+            PropertyChanged("ManArtikelVisibility")
             ' Every set resets the manual-article fields, hiding as well as showing, so any entry
             ' in progress is lost whenever the panel's visibility is assigned.
             MauelleArtikelAnlageInit()
@@ -473,7 +473,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As System.Windows.Visibility)
             m_Zahlung_DigitalVisibility = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("Zahlung_DigitalVisibility"))
+            PropertyChanged("Zahlung_DigitalVisibility")
         End Set
     End Property
 
@@ -490,7 +490,7 @@ Partial Public Class clsUiKasseMain
                 Me.Zahlung_DigitalVisibility = Value
                 m_ZahlungVisibility = AnzeigeAusblenden
             Else
-                RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("ZahlungVisibility"))
+                PropertyChanged("ZahlungVisibility")
             End If
         End Set
     End Property
@@ -500,7 +500,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As System.Windows.Visibility)
             m_MatchAendernVisibility = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("MatchAendernVisibility"))
+            PropertyChanged("MatchAendernVisibility")
         End Set
     End Property
 
@@ -513,7 +513,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As Boolean)
             m_AbholfachEnabled = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("AbholfachEnabled"))
+            PropertyChanged("AbholfachEnabled")
         End Set
     End Property
 
@@ -524,7 +524,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As String)
             m_AbholfachLable = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("AbholfachLable"))
+            PropertyChanged("AbholfachLable")
         End Set
     End Property
     Public Property TerminalNrÄndernMöglich_Enabled() As Boolean
@@ -533,7 +533,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As Boolean)
             m_TerminalNrÄndernMöglich_Enabled = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("TerminalNrÄndernMöglich_Enabled"))
+            PropertyChanged("TerminalNrÄndernMöglich_Enabled")
         End Set
     End Property
 
@@ -544,7 +544,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As Boolean)
             m_FunktionsButtonsEnabled = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("FunktionsButtonsEnabled"))
+            PropertyChanged("FunktionsButtonsEnabled")
         End Set
     End Property
 
@@ -554,7 +554,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As Boolean)
             m_Artikel_SuchAnzeige_Klein_Enabled = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("Artikel_SuchAnzeige_Klein_Enabled"))
+            PropertyChanged("Artikel_SuchAnzeige_Klein_Enabled")
         End Set
     End Property
 
@@ -564,7 +564,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As Boolean)
             m_Artikel_SchnellAuswahl_Enabled = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("Artikel_SchnellAuswahl_Enabled"))
+            PropertyChanged("Artikel_SchnellAuswahl_Enabled")
         End Set
     End Property
 
@@ -574,7 +574,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As Boolean)
             m_EinAusButtonsEnabled = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("EinAusButtonsEnabled"))
+            PropertyChanged("EinAusButtonsEnabled")
         End Set
     End Property
 
@@ -634,10 +634,10 @@ Partial Public Class clsUiKasseMain
             ' SuchbegriffEnabled assignment made earlier is overwritten here.
             m_PositionenEnabled = Value
             SuchbegriffEnabled = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("PositionenEnabled"))
+            PropertyChanged("PositionenEnabled")
             ' PositionenNotEnabled is derived from this value, so its notice must follow, or
             ' bindings to it keep the old state.
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("PositionenNotEnabled"))
+            PropertyChanged("PositionenNotEnabled")
         End Set
     End Property
 
@@ -648,7 +648,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As Boolean)
             m_SuchbegriffEnabled = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("SuchbegriffEnabled"))
+            PropertyChanged("SuchbegriffEnabled")
         End Set
     End Property
 
@@ -673,10 +673,10 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As System.Windows.Visibility)
             m_btnNeuerVorgangVisibility = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("btnNeuerVorgangVisibility"))
+            PropertyChanged("btnNeuerVorgangVisibility")
             ' btnMitarbeiterLoginVisibility is derived from this value, so both notices are raised
             ' together.
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("btnMitarbeiterLoginVisibility"))
+            PropertyChanged("btnMitarbeiterLoginVisibility")
         End Set
     End Property
 
@@ -700,7 +700,7 @@ Partial Public Class clsUiKasseMain
                 btnNeuerVorgangVisibility = Windows.Visibility.Hidden
 
             End If
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("PositionenVisibility"))
+            PropertyChanged("PositionenVisibility")
         End Set
     End Property
 
@@ -710,7 +710,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As Integer)
             m_AktuelleZeile = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("AktuelleZeile"))
+            PropertyChanged("AktuelleZeile")
             ' Article info is refreshed after every assignment, even when the row number is
             ' unchanged, because the setter does not compare old and new values.
             Me.ArtikelInfosAnzeigen()
@@ -727,7 +727,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As Boolean)
             _btnNeuerVorgangFocusSetzen = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("btnNeuerVorgangFocusSetzen"))
+            PropertyChanged("btnNeuerVorgangFocusSetzen")
         End Set
     End Property
     Public Property tbxNachlassFocusSetzen() As Boolean
@@ -736,7 +736,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As Boolean)
             _tbxNachlassFocusSetzen = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("tbxNachlassFocusSetzen"))
+            PropertyChanged("tbxNachlassFocusSetzen")
         End Set
     End Property
 
@@ -746,7 +746,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As Boolean)
             _GutscheinAnlegenFocusSetzen = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("GutscheinAnlegenFocusSetzen"))
+            PropertyChanged("GutscheinAnlegenFocusSetzen")
         End Set
     End Property
 
@@ -756,7 +756,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As Boolean)
             _InitialienFocusSetzen = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("InitialienFocusSetzen"))
+            PropertyChanged("InitialienFocusSetzen")
         End Set
     End Property
 
@@ -766,7 +766,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As Boolean)
             _SuchBegriffFocusSetzen = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("SuchBegriffFocusSetzen"))
+            PropertyChanged("SuchBegriffFocusSetzen")
         End Set
     End Property
     Public Property GeparkteVisibility() As System.Windows.Visibility
@@ -775,7 +775,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As System.Windows.Visibility)
             m_GeparkteVisibility = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("GeparkteVisibility"))
+            PropertyChanged("GeparkteVisibility")
 
         End Set
     End Property
@@ -791,7 +791,7 @@ Partial Public Class clsUiKasseMain
                 EinAusButtonsEnabled = False
             End If
             m_Reservierungen_OhneAbholschein_GefundenVisibility = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("Reservierungen_OhneAbholschein_GefundenVisibility"))
+            PropertyChanged("Reservierungen_OhneAbholschein_GefundenVisibility")
         End Set
     End Property
 
@@ -805,7 +805,7 @@ Partial Public Class clsUiKasseMain
             If Value = Windows.Visibility.Visible Then
                 EinAusButtonsEnabled = False
             End If
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("Reservierungen_GefundenVisibility"))
+            PropertyChanged("Reservierungen_GefundenVisibility")
         End Set
     End Property
     Public Property Anzahlung_GefundenVisibility() As System.Windows.Visibility
@@ -818,7 +818,7 @@ Partial Public Class clsUiKasseMain
             If Value = Windows.Visibility.Visible Then
                 EinAusButtonsEnabled = False
             End If
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("Anzahlung_GefundenVisibility"))
+            PropertyChanged("Anzahlung_GefundenVisibility")
         End Set
     End Property
     Public Property Gutschein_GefundenVisibility() As System.Windows.Visibility
@@ -831,7 +831,7 @@ Partial Public Class clsUiKasseMain
             If Value = Windows.Visibility.Visible Then
                 EinAusButtonsEnabled = False
             End If
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("Gutschein_GefundenVisibility"))
+            PropertyChanged("Gutschein_GefundenVisibility")
 
         End Set
     End Property
@@ -845,7 +845,7 @@ Partial Public Class clsUiKasseMain
             If Value = Windows.Visibility.Visible Then
                 EinAusButtonsEnabled = False
             End If
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("AnzahlungVisibility"))
+            PropertyChanged("AnzahlungVisibility")
         End Set
     End Property
     ''' <summary>
@@ -881,7 +881,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As System.Windows.Visibility)
             m_SichtBar_Initialien = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("SichtBar_Initialien"))
+            PropertyChanged("SichtBar_Initialien")
         End Set
     End Property
 
@@ -903,7 +903,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal value As String)
             _NachlassGrpText = value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("NachlassGrpText"))
+            PropertyChanged("NachlassGrpText")
         End Set
     End Property
 
@@ -916,7 +916,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal value As Double)
             _Nachlass = value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("Nachlass"))
+            PropertyChanged("Nachlass")
         End Set
     End Property
 
@@ -926,7 +926,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal value As String)
             _lblNachlassEinheit_Caption = value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("lblNachlassEinheit_Caption"))
+            PropertyChanged("lblNachlassEinheit_Caption")
         End Set
     End Property
 
@@ -936,7 +936,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal value As String)
             _lblNachlass_Caption = value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("lblNachlass_Caption"))
+            PropertyChanged("lblNachlass_Caption")
         End Set
     End Property
     ''' <summary>
@@ -1058,7 +1058,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As String)
             m_lbl_MitArbeiter_btn1 = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("lbl_MitArbeiter_btn1"))
+            PropertyChanged("lbl_MitArbeiter_btn1")
         End Set
     End Property
 
@@ -1068,7 +1068,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As String)
             m_lbl_MitArbeiter_btn2 = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("lbl_MitArbeiter_btn2"))
+            PropertyChanged("lbl_MitArbeiter_btn2")
         End Set
     End Property
     Public Property lbl_MitArbeiter_btn3() As String
@@ -1077,7 +1077,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As String)
             m_lbl_MitArbeiter_btn3 = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("lbl_MitArbeiter_btn3"))
+            PropertyChanged("lbl_MitArbeiter_btn3")
         End Set
     End Property
     Public Property lbl_MitArbeiter_btn4() As String
@@ -1086,7 +1086,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As String)
             m_lbl_MitArbeiter_btn4 = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("lbl_MitArbeiter_btn4"))
+            PropertyChanged("lbl_MitArbeiter_btn4")
         End Set
     End Property
     Public Property lbl_MitArbeiter_btn5() As String
@@ -1095,7 +1095,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As String)
             m_lbl_MitArbeiter_btn5 = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("lbl_MitArbeiter_btn5"))
+            PropertyChanged("lbl_MitArbeiter_btn5")
         End Set
     End Property
     Public Property lbl_MitArbeiter_btn6() As String
@@ -1104,7 +1104,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As String)
             m_lbl_MitArbeiter_btn6 = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("lbl_MitArbeiter_btn6"))
+            PropertyChanged("lbl_MitArbeiter_btn6")
         End Set
     End Property
 
@@ -1114,7 +1114,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As String)
             m_lbl_MitArbeiter_btn7 = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("lbl_MitArbeiter_btn7"))
+            PropertyChanged("lbl_MitArbeiter_btn7")
         End Set
     End Property
     Public Property lbl_MitArbeiter_btn8() As String
@@ -1123,7 +1123,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As String)
             m_lbl_MitArbeiter_btn8 = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("lbl_MitArbeiter_btn8"))
+            PropertyChanged("lbl_MitArbeiter_btn8")
         End Set
     End Property
     Public Property lbl_MitArbeiter_btn9() As String
@@ -1132,7 +1132,7 @@ Partial Public Class clsUiKasseMain
         End Get
         Set(ByVal Value As String)
             m_lbl_MitArbeiter_btn9 = Value
-            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("lbl_MitArbeiter_btn9"))
+            PropertyChanged("lbl_MitArbeiter_btn9")
         End Set
     End Property
 

@@ -10,7 +10,6 @@ Imports Quatero.Basis.App
 Imports Quatero.Basis.WPF.Windows
 
 Imports Quatero.Basis
-Imports Quatero.Basis
 Imports Quatero.Basis.Datentypen
 Imports Belletra.Basis.Variables
 Imports Belletra.POS.FiskalyConnector.Datenklassen
@@ -404,12 +403,6 @@ Partial Public Class clsUiKasseMain
 
 #Region "AktionenZugelassen"
 
-    Public Enum AktionenBeimErfassen
-        MatchcodeAendern
-        RabattGewaehren
-        PreisAendern
-        MengeAendern
-    End Enum
 
     ''' <summary>
     ''' Returns True when there are no positions, no row is selected, or the VorgangsArt is not
@@ -640,16 +633,16 @@ Partial Public Class clsUiKasseMain
 
                 If Not IsNothing(objTss) AndAlso objTss.Id.ToString <> "" Then
                     If GlobalVar.Fiskaly_TssID <> objTss.Id.ToString Then
-                        Logging.Anlegen("Fehler beim erstellen der GUID. GlobalVar passt nicht zur Rückmeldung!", Logging.LibrasModul._20_Kassenmeldungen_ChipKarte, Logging.Wichtigkeit.Fehler)
+                        Logging.Anlegen("Fehler beim erstellen der GUID. GlobalVar passt nicht zur Rückmeldung!", Logging.LibrasModul.POS, Logging.Wichtigkeit.Fehler)
                     Else
                         ' Vorgaben neu lesen.
                         VorgabenVerwalten.globalVorgabenNachlesen()
                         EvrovanWpfMsgBox.Show(NameOf(clsUiKasseMain), "TSE Aktivierung", String.Format("Die KassenSicherungverordnung wurde erfolgreich aktiviert. TSE Version ist {0}", objTss.Version), "TSE Aktivierung")
-                        Logging.Anlegen(String.Format("KassenSichV - TssID wurde abgerufen und gespeichert! TSE-ID={0} - TSE-Version={1}", objTss.Id, objTss.Version), Logging.LibrasModul._20_Kassenmeldungen_ChipKarte, Logging.Wichtigkeit.Info)
+                        Logging.Anlegen(String.Format("KassenSichV - TssID wurde abgerufen und gespeichert! TSE-ID={0} - TSE-Version={1}", objTss.Id, objTss.Version), Logging.LibrasModul.POS, Logging.Wichtigkeit.Info)
                     End If
 
                 Else
-                    Logging.Anlegen("Es wurde keine TSS beim erstellen zurückgegeben. Connector nicht nutzbar!", Logging.LibrasModul._20_Kassenmeldungen_ChipKarte, Logging.Wichtigkeit.Fehler)
+                    Logging.Anlegen("Es wurde keine TSS beim erstellen zurückgegeben. Connector nicht nutzbar!", Logging.LibrasModul.POS, Logging.Wichtigkeit.Fehler)
                 End If
             Else
                 '' Gucken ob in FiskalySignatureValues vorhanden - 
@@ -660,9 +653,9 @@ Partial Public Class clsUiKasseMain
                     ' The 2X client is asked only if the 1X lookup returned a non-empty id. Its
                     ' result replaces objTss1X, so if the 1X lookup finds nothing, or the 2X
                     ' lookup returns nothing, no DB entry is created.
-                    objTss1X = KassenSichV.getClient(GlobaleVariablen.TssVersionType.Fiskaly1X).GetTSS(GlobalVar.Fiskaly_TssID)
+                    objTss1X = KassenSichV.getClient(GlobaleVariablen.TssVersionType.TssVersionV1).GetTSS(GlobalVar.Fiskaly_TssID)
                     If Not IsNothing(objTss1X) AndAlso Not IsNothing(objTss1X.Id) AndAlso objTss1X.Id <> "" Then
-                        objTss1X = KassenSichV.getClient(GlobaleVariablen.TssVersionType.Fiskaly2X).GetTSS(GlobalVar.Fiskaly_TssID)
+                        objTss1X = KassenSichV.getClient(GlobaleVariablen.TssVersionType.TssVersionV2).GetTSS(GlobalVar.Fiskaly_TssID)
                     End If
                     If Not IsNothing(objTss1X) AndAlso Not IsNothing(objTss1X.Id) AndAlso objTss1X.Id <> "" Then
                         KassenSichV.getClient.CreateTssDbEntry(objTss1X.Id, objTss1X.Version, objTss1X.LibrasInternalVersion, "", "")

@@ -10,7 +10,6 @@ Imports Quatero.Basis.Vorgaben
 Imports BelleTra.Artikel
 Imports AdreA = BelleTra.Adressen.Allgemein
 
-Imports Quatero.Basis
 Imports Belletra.Basis.Variables
 Imports System.Windows.Threading
 Imports Quatero.Basis.WPF
@@ -166,7 +165,7 @@ Partial Public Class clsUiKasseMain
 		End If
 
 		If VorgabenVerwalten.globalVorgaben().KassenSichV_Aktiv = True Then
-			If GlobalVar.Fiskaly_TssVersion = GlobaleVariablen.TssVersionType.V02_2020_12_31 Then
+			If GlobalVar.Fiskaly_TssVersion = GlobaleVariablen.TssVersionType.TssVersionV2 Then
 
 				' Only TSE V2 is swept for transactions still in state STARTED.
 				Dim lstTra As List(Of BelleTra.POS.FiskalyConnector.Datenklassen.FiskalyTransaction) = KassenSichV.getClient().ListTransactions(GlobalVar.Fiskaly_TssID, BelleTra.POS.FiskalyConnector.FiskalyClient.TransactionState.STARTED) 'Liste STARTED
@@ -248,15 +247,15 @@ Partial Public Class clsUiKasseMain
 				' If a receipt with Beleg_VorgangsArt 99 exists since abDatum, the flags are left
 				' untouched.
 				If Vorgabewerte.SqlConnector.DCount("KassenNr", "Kassenbelege", "KassenNr=" & hKassenNr & " AND Beleg_VorgangsArt=99 AND Datum>='" & UtilDate.DateToSQLFormat(abDatum) & "'") = 0 Then 'Prüffall, wenn VorgangsArt 99 vorhanden dann interessiert mich das nicht
-					Logging.Warn(Logging.LibrasModul.Kasse, "Es wurden Belege gefunden mit AbschlussGebucht=true und Abschluss_FK=false")
+					Logging.Warn(Logging.LibrasModul.POS, "Es wurden Belege gefunden mit AbschlussGebucht=true und Abschluss_FK=false")
 					Vorgabewerte.SqlConnector.RunSql("Update Kassenbelege SET AbschlussGebucht=0 WHERE KassenNr=" & hKassenNr & " AND Isnull(Abschluss_FK,0)=0 AND isnull(AbschlussGebucht,0)=1 " &
 						" AND Datum>='" & UtilDate.DateToSQLFormat(abDatum) & "'")
 
 				End If
 			End If
 		Catch ex As Exception
-			Logging.Warn(Logging.LibrasModul.Kasse, "Fehler bei PrüfenObGebuchtGesetzt")
-			Logging.Warn(Logging.LibrasModul.Kasse, ex)
+			Logging.Warn(Logging.LibrasModul.POS, "Fehler bei PrüfenObGebuchtGesetzt")
+			Logging.Warn(Logging.LibrasModul.POS, ex)
 		End Try
 
 	End Sub
@@ -319,7 +318,7 @@ Partial Public Class clsUiKasseMain
 				' Receipts from an earlier day force a closing before any new receipt. Receipts
 				' from today only raise a warning. The year-2000 bound skips an unset date.
 				If BelegDatumAb > CDate("01.01.2000") AndAlso DateDiff(DateInterval.Day, BelegDatumAb.Date, Now.Date) <> 0 Then
-					EvrovanMsgBox.Show("Es sind Belege für Kasse: " & BelegnummerVon & " im System, für die noch kein Abschluss gemacht wurde. Ohne Abschluss kann kein neuer Beleg erstellt werden", EvrovanMsgBoxStyle.OkOnly)
+					EvrovanMsgBox.Show("Es sind Belege für Kasse: " & BelegnummerVon & " im System, für die noch kein Abschluss gemacht wurde. Ohne Abschluss kann kein neuer Beleg erstellt werden", EvrovanMsgBoxStyle.ButtonOKOnly)
 					KasseWährendAbschlussFreigeben()
 					MerkeKasse = KassenNr
 					KassenNr = BelegnummerVon
@@ -332,7 +331,7 @@ Partial Public Class clsUiKasseMain
 					AbschlussBelegeChecken()
 				ElseIf BelegDatumAb > CDate("01.01.2000") AndAlso DateDiff(DateInterval.Day, BelegDatumAb.Date, Now.Date) = 0 Then
 					Call EvrovanMsgBox.Show("Abschluss vergessen? Es sind noch Belege für Kasse: " & BelegnummerVon & "  im System, für die noch kein Abschluss gemacht wurde",
-										 EvrovanMsgBoxStyle.Information, "OK", "OK", "Kasse", "BelegeVorhanden")
+										 EvrovanMsgBoxStyle.PictureInformation, "OK", "OK", "Kasse", "BelegeVorhanden")
 					KasseWährendAbschlussFreigeben()
 				End If
 
@@ -350,7 +349,7 @@ Partial Public Class clsUiKasseMain
 									   Button1Caption:="OK")
 
 					If VorgabenVerwalten.globalVorgaben().KassenSichV_Aktiv = True Then
-						If GlobalVar.Fiskaly_TssVersion = GlobaleVariablen.TssVersionType.V01_2020_09_30 Then
+						If GlobalVar.Fiskaly_TssVersion = GlobaleVariablen.TssVersionType.TssVersionV1 Then
 							' Without a TSS ID nothing has to be deactivated, so only the stored
 							' version is switched.
 							If Quatero.Basis.Datentypen.UtilString.IsStringLeer(GlobalVar.Fiskaly_TssID) = False Then
@@ -359,14 +358,14 @@ Partial Public Class clsUiKasseMain
 									"Alle Daten von V1 bleiben erhalten!", "KassenSichV Update", "OK")
 								If VorgabenVerwalten.globalVorgaben().DeactivateTss("KassenSichV V1 wird deaktiviert und auf V2 aktualisiert") = True Then
 									VorgabenVerwalten.globalVorgaben().KassenSichV_Aktiv = True
-									GlobalVar.UpdateTSSVersion(GlobaleVariablen.TssVersionType.V02_2020_12_31)
+									GlobalVar.UpdateTSSVersion(GlobaleVariablen.TssVersionType.TssVersionV2)
 									EvrovanWpfMsgBox.Show("clsUiKasseMain", "KassenSichV Update", $"Die deaktivierung der alten TSE war erfolgreich.{vbNewLine}{vbNewLine}Bitte starten Sie die Kassensoftware neu damit die TSE V2 aktiviert werden kann", "KassenSichV Update", "OK")
 								Else
 									EvrovanWpfMsgBox.Show("clsUiKasseMain", "KassenSichV Update", "Fehler beim Deaktivieren der KassenSichV V1 - Bitte Nordwerk Informieren!", "KassenSichV Update", "OK")
 
 								End If
 							Else
-								GlobalVar.UpdateTSSVersion(GlobaleVariablen.TssVersionType.V02_2020_12_31)
+								GlobalVar.UpdateTSSVersion(GlobaleVariablen.TssVersionType.TssVersionV2)
 							End If
 						End If
 					End If

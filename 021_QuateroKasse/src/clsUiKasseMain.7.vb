@@ -4,7 +4,6 @@ Imports BelleTra.Artikel
 Imports Quatero.Basis.Datenbank
 Imports Quatero.Basis
 Imports Quatero.Basis.Forms
-Imports Quatero.Basis
 Imports Quatero.Basis.Datentypen
 Imports Quatero.Basis.WPF
 Imports System.Windows.Input
@@ -191,7 +190,7 @@ Partial Public Class clsUiKasseMain
     Public ReadOnly Property doMakroInBeleg As ICommand
         Get
             If cmdMakroInBeleg Is Nothing Then
-                cmdMakroInBeleg = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecMakroinBeleg)
+                cmdMakroInBeleg = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecDoMakroInBeleg)
             End If
             Return cmdMakroInBeleg
         End Get
@@ -200,7 +199,7 @@ Partial Public Class clsUiKasseMain
     Public ReadOnly Property doEinstellungen As ICommand
         Get
             If cmdEinstellungen Is Nothing Then
-                cmdEinstellungen = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.doEinstellungen)
+                cmdEinstellungen = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecDoEinstellungen)
             End If
             Return cmdEinstellungen
         End Get
@@ -209,7 +208,7 @@ Partial Public Class clsUiKasseMain
     Public ReadOnly Property doFinanzbericht As ICommand
         Get
             If cmdFinanzbericht Is Nothing Then
-                cmdFinanzbericht = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.Finanzbericht)
+                cmdFinanzbericht = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecDoFinanzbericht)
             End If
             Return cmdFinanzbericht
         End Get
@@ -218,7 +217,7 @@ Partial Public Class clsUiKasseMain
     Public ReadOnly Property doEcCashAbschluss As ICommand
         Get
             If cmdEcCashAbschluss Is Nothing Then
-                cmdEcCashAbschluss = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.EcCashSchichtabschluss)
+                cmdEcCashAbschluss = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecDoEcCashAbschluss)
             End If
             Return cmdEcCashAbschluss
         End Get
@@ -227,7 +226,7 @@ Partial Public Class clsUiKasseMain
     Public ReadOnly Property doEcCashAbschlussNachdrucken As ICommand
         Get
             If cmdEcCashAbschlussNachdrucken Is Nothing Then
-                cmdEcCashAbschlussNachdrucken = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.EcCashAbschlussNachDrucken)
+                cmdEcCashAbschlussNachdrucken = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecdoEcCashAbschlussNachdrucken)
             End If
             Return cmdEcCashAbschlussNachdrucken
         End Get
@@ -236,7 +235,7 @@ Partial Public Class clsUiKasseMain
     Public ReadOnly Property doEcCashDiagnoseDrucken As ICommand
         Get
             If cmdEcCashDiagnoseDrucken Is Nothing Then
-                cmdEcCashDiagnoseDrucken = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.EcCashDiagnoseDrucken)
+                cmdEcCashDiagnoseDrucken = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecDoEcCashDiagnoseDrucken)
             End If
             Return cmdEcCashDiagnoseDrucken
         End Get
@@ -245,7 +244,7 @@ Partial Public Class clsUiKasseMain
     Public ReadOnly Property doGutscheinHistorie As ICommand
         Get
             If cmdGutscheinHistorie Is Nothing Then
-                cmdGutscheinHistorie = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.GutscheinHistorie)
+                cmdGutscheinHistorie = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecDoGutscheinHistorie)
             End If
             Return cmdGutscheinHistorie
         End Get
@@ -254,7 +253,7 @@ Partial Public Class clsUiKasseMain
     Public ReadOnly Property doAnzahlungHistorie As ICommand
         Get
             If cmdAnzahlungHistorie Is Nothing Then
-                cmdAnzahlungHistorie = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.AnzahlungHistorie)
+                cmdAnzahlungHistorie = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecDoAnzahlungHistorie)
             End If
             Return cmdAnzahlungHistorie
         End Get
@@ -717,7 +716,7 @@ Partial Public Class clsUiKasseMain
         ' skip the discount prompt.
         Me.KundenRabatt = 0.0
         Dim Adresse As BelleTra.Adressen.Allgemein.Adresse
-        Adresse = BelleTra.Adressen.Allgemein.Adresse.Suchen(BelleTra.Adressen.Allgemein.AdrGruppe.Kunden)
+        Adresse = BelleTra.Adressen.Allgemein.Adresse.Suchen(BelleTra.Adressen.Allgemein.AdrGruppe.Kunde)
         If Adresse IsNot Nothing Then
             ' anderes kunden fenster
             If (PrüfungIstMuss) OrElse (MitPrüfung) And (Not VorgabenVerwalten.globalVorgaben().AdressePrüfenNichtAnzeigen) Then

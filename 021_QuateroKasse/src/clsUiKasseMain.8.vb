@@ -18,7 +18,6 @@ Imports Quatero.Kasse.Daten
 Imports Quatero.Basis.Datentypen
 Imports Quatero.Basis.Datenbank
 Imports Quatero.Kasse.Daten.clsDaten_Belege
-Imports Quatero.Basis.Datentypen
 
 #Region "F-Tasten-Funktionen"
 
@@ -554,7 +553,7 @@ Partial Public Class clsUiKasseMain
                 If MitFrage Then
                     MitStorno = (EvrovanWpfMsgBox.Show("Kasse", "SofortStorno", "Storno jetzt durchführen",
                                                "Storno", "Storno durchführen", "Abbrechen", Nothing, Nothing, Nothing, Nothing, Nothing,
-                                               EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.Alle) = MsgBoxResult.Yes)
+                                               EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.AlleArbeitsplätze) = MsgBoxResult.Yes)
                 End If
 
                 If MitStorno Then
@@ -661,7 +660,7 @@ Partial Public Class clsUiKasseMain
             Else
                 ' Reprints the last finished receipt of this till as a normal print.
                 Dim StartBonDrucken As Bon = New Bon(m_HauptForm.KassenNr, m_HauptForm.LetzteBelegNr)
-                StartBonDrucken.Drucken(Bon.DruckArt.Normal, Nothing, "")
+                StartBonDrucken.Drucken(Bon.DruckArt.Drucken, Nothing, "")
                 StartBonDrucken = Nothing
                 If m_HauptForm.KassenModus = eModus.Erfassen Then
                     m_HauptForm.DoSuchbegriffFocusSetzen(False)

@@ -712,8 +712,6 @@ Partial Public Class clsUiKasseMain
 
     Public MengeAusEingabe As Double
 
-    Public Event CallPropertyChanged As System.ComponentModel.PropertyChangedEventHandler Implements System.ComponentModel.INotifyPropertyChanged.PropertyChanged
-
     Private m_GutscheinVisibility As Visibility
     Private m_Lieferschein_Vorgänge_GefundenVisibility As Visibility
     Private m_Lieferschein_GefundenVisibility As Visibility

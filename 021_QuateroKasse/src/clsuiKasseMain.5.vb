@@ -287,7 +287,7 @@ Partial Public Class clsUiKasseMain
 
 
                 '' '         Logging
-                If Daten.VorgabenVerwalten.globalVorgaben().ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Neuer Vorgang01: " & Now.Minute.ToString & ":" & Now.Second.ToString & ":" & Now.Millisecond.ToString, ProgLog.Wichtigkeit.Normal)
+                If Daten.VorgabenVerwalten.globalVorgaben().ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Neuer Vorgang01: " & Now.Minute.ToString & ":" & Now.Second.ToString & ":" & Now.Millisecond.ToString, ProgLog.Wichtigkeit.unkritisch)
                 ' Keep the previous number before Neu replaces BelegNr.
                 LetzteBelegNr = UtilInt.NZ(BelegNr, 0)
 
@@ -310,7 +310,7 @@ Partial Public Class clsUiKasseMain
 
 
                 '' '         Logging
-                If Daten.VorgabenVerwalten.globalVorgaben().ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Neuer Vorgang02: " & Now.Minute.ToString & ":" & Now.Second.ToString & ":" & Now.Millisecond.ToString, ProgLog.Wichtigkeit.Normal)
+                If Daten.VorgabenVerwalten.globalVorgaben().ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Neuer Vorgang02: " & Now.Minute.ToString & ":" & Now.Second.ToString & ":" & Now.Millisecond.ToString, ProgLog.Wichtigkeit.unkritisch)
                 ' Must be False before the mode switch, or the resumed-receipt path would skip the
                 ' initials prompt.
                 Beleg_WurdeAusgeparkt = False
@@ -321,7 +321,7 @@ Partial Public Class clsUiKasseMain
                 KassenTitelSetzen("Neu-006")
 
                 '' '         Logging
-                If Daten.VorgabenVerwalten.globalVorgaben().ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Neuer Vorgang03: " & Now.Minute.ToString & ":" & Now.Second.ToString & ":" & Now.Millisecond.ToString, ProgLog.Wichtigkeit.Normal)
+                If Daten.VorgabenVerwalten.globalVorgaben().ProtokollAn Then ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Neuer Vorgang03: " & Now.Minute.ToString & ":" & Now.Second.ToString & ":" & Now.Millisecond.ToString, ProgLog.Wichtigkeit.unkritisch)
                 AktuelleKundenName = ""
                 If Daten.VorgabenVerwalten.globalVorgaben().MitInitialien = True AndAlso SichtBar_Initialien = Visibility.Visible Then
                     DoInitialienFocusSetzen()
@@ -350,8 +350,8 @@ Partial Public Class clsUiKasseMain
         If meldungAbschuß > 0 And meldungOffen = 0 Then
             If EvrovanWpfMsgBox.Show("clsUiKasseMain", "BelegNachAbschluss",
                                   String.Format("Achtung. Es wurde heute bereits ein Abschluss gemacht.{0}Ein weiterer Beleg erfordert einen neuen Abschluss.{1}Wirklich einen neuen Beleg erstellen?", vbCrLf, vbCrLf),
-                                   "Neue Beleg trotz Abschluss", "Neuen Beleg erstellen", "Keinen neuen Beleg erstellen", EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.Keine, EvrovanWpfMsgBox.FocusedButton.Button_No) = MessageBoxResult.Yes Then
-                Belletra.Basis.Logging.Info(Belletra.Basis.Logging.LibrasModul.Kasse, "Neuer Beleg obwohl bereits ein Abschluss gemacht worden ist. Meldung ob ein neuer Beleg aufgemacht werden soll und somit ein neuer Abschluss notwendig ist wurde vom Kunden mit 'neuen Beleg erstellen' bestätigt ")
+                                   "Neue Beleg trotz Abschluss", "Neuen Beleg erstellen", "Keinen neuen Beleg erstellen", EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.KeineSpeichermöglichkeit, EvrovanWpfMsgBox.FocusedButton.Button_No) = MessageBoxResult.Yes Then
+                Belletra.Basis.Logging.Info(Belletra.Basis.Logging.LibrasModul.POS, "Neuer Beleg obwohl bereits ein Abschluss gemacht worden ist. Meldung ob ein neuer Beleg aufgemacht werden soll und somit ein neuer Abschluss notwendig ist wurde vom Kunden mit 'neuen Beleg erstellen' bestätigt ")
                 Return True
             End If
             Return False
@@ -383,7 +383,7 @@ Partial Public Class clsUiKasseMain
             ' A receipt from another till is refused when resuming across tills is off or
             ' KassenSichV is active.
             If DirectCast(objGeparkte.Rows.Rows(objGeparkte.AktuelleZeile), clsDaten_Belege_Row_Definition).KassenNr <> KassenNr And (Daten.VorgabenVerwalten.globalVorgaben().AusparkenÜberKassenHinweg = False Or Daten.VorgabenVerwalten.globalVorgaben().KassenSichV_Aktiv = True) Then
-                EvrovanMsgBox.Show("Bitte parken Sie diesen Beleg an Kasse: " & DirectCast(objGeparkte.Rows.Rows(objGeparkte.AktuelleZeile), clsDaten_Belege_Row_Definition).KassenNr & " aus", EvrovanMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("Bitte parken Sie diesen Beleg an Kasse: " & DirectCast(objGeparkte.Rows.Rows(objGeparkte.AktuelleZeile), clsDaten_Belege_Row_Definition).KassenNr & " aus", EvrovanMsgBoxStyle.ButtonOKOnly)
                 Exit Sub
             ElseIf DirectCast(objGeparkte.Rows.Rows(objGeparkte.AktuelleZeile), clsDaten_Belege_Row_Definition).KassenNr <> KassenNr Then
                 ' Otherwise the other till's receipt is copied into this till, and this till
@@ -439,7 +439,7 @@ Partial Public Class clsUiKasseMain
                         KassenTitelSetzen()
                     End If
                 Else
-                    EvrovanMsgBox.Show("Dieser Beleg wurde bereits an einer anderen Kasse ausgeparkt", EvrovanMsgBoxStyle.OkOnly)
+                    EvrovanMsgBox.Show("Dieser Beleg wurde bereits an einer anderen Kasse ausgeparkt", EvrovanMsgBoxStyle.ButtonOKOnly)
 
                 End If
             End If
@@ -475,7 +475,7 @@ Partial Public Class clsUiKasseMain
             objBelegeDaten.Einparken()
             KassenInitialisieren(True)
         Else
-            EvrovanMsgBox.Show("Der Beleg hat keine Positionen - Einparken nicht möglich", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Der Beleg hat keine Positionen - Einparken nicht möglich", EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
     End Sub
 

@@ -81,6 +81,13 @@ Public Class Adresse
     Public Property KundenKartenNr As String
     Public Property BücherGilde As Boolean
     Public Property Kunde_deaktiv As Boolean
+    ''' <summary>
+    ''' Read only by Nachlesen: a customer's price group (column VKPreisgruppe, 0 none), the supplier
+    ''' whose prices a customer gets (0 none) and a supplier's wholesaler profile.
+    ''' </summary>
+    Public Property VK_Preisgruppe As Integer
+    Public Property Kunde_Preisbasis_Lieferant As Integer
+    Public Property BarsortimentProfilEnum As Belletra.Basis.AdressEnums.eBarsortimentProfil
 
     ''' <summary>The columns Nachlesen reads and Speichern writes, paired with their properties.</summary>
     Private Shared ReadOnly Felder As String() = {"SuchName", "Anrede", "Anrede_Titel", "Name1", "Name2", "Name3", "Strasse", "PLZ", "Ort", "Land",
@@ -119,6 +126,10 @@ Public Class Adresse
                 Case Else : CallByName(Me, Feld, CallType.Set, UtilString.NZ(r(Feld)))
             End Select
         Next
+        Dim Spalte = Function(Feld As String) If(r.Table.Columns.Contains(Feld), r(Feld), Nothing)
+        VK_Preisgruppe = UtilInt.NZ(Spalte("VKPreisgruppe"))
+        Kunde_Preisbasis_Lieferant = UtilInt.NZ(Spalte("Kunde_Preisbasis_Lieferant"))
+        BarsortimentProfilEnum = UtilInt.NZ(Spalte("BarsortimentProfil"))
         Datengeladen = True
     End Sub
 

@@ -1,7 +1,7 @@
 Imports BelleTra.Artikel.Allgemein.ArtikelConnect
 Imports BelleTra.Artikel.Allgemein
 Imports BelleTra.Artikel.Daten
-Imports BelleTra.Artikel.Allgemein.ArtikelBaum
+Imports BelleTra.Artikel.ArtikelBaum
 Imports BelleTra.Artikel.Allgemein.ArtikelConnect.ArtikelMain
 Imports LiBraSBiblio.modString
 Imports LiBraSBiblio.modArtikel

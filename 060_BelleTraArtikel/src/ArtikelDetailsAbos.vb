@@ -19,7 +19,7 @@ Public Class ArtikelDetailsAbos
     Private m_SqlRePos As Datenbank.SqlConnectResult
     Private m_VorgangNr As Long
 
-    Public Sub ShowArtikel() Implements IArtikelDetailForm.ShowArtikel
+    Public Sub ShowArtikel()
         ShowArtikel(Nothing)
     End Sub
     Public Sub ShowArtikel(ByVal nArtikel As BelleTra.Artikel.Artikel) Implements IArtikelDetailForm.ShowArtikel

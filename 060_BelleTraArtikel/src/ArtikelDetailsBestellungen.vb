@@ -423,7 +423,7 @@ Public Class ArtikelDetailsBestellungen
 
 #Region "Propertys"
 
-    Public Property Artikel As Artikel
+    Public Property Artikel As Artikel Implements IArtikelDetailForm.Artikel
         Get
             Return m_Artikel
         End Get
@@ -432,7 +432,7 @@ Public Class ArtikelDetailsBestellungen
         End Set
     End Property
 
-    Public Property SqlRe As SqlConnectResult
+    Public Property SqlRe As SqlConnectResult Implements IArtikelDetailForm.SqlRe
         Get
             Return m_SqlRe
         End Get

@@ -80,7 +80,7 @@ Public Class ArtikelDetailsBestellungen_Alles
         SetDataChangesToMain()
     End Sub
 
-    Private Sub ShowArtikel() Implements IArtikelDetailForm.ShowArtikel
+    Private Sub ShowArtikel()
         Call ShowArtikel(Nothing)
     End Sub
 
@@ -325,7 +325,7 @@ Public Class ArtikelDetailsBestellungen_Alles
         End Set
     End Property
 
-    Public Property SqlRe() As Quatero.Basis.Datenbank.SqlConnectResult
+    Public Property SqlRe() As Quatero.Basis.Datenbank.SqlConnectResult Implements IArtikelDetailForm.SqlRe
         Get
             Return m_SqlRe
         End Get

@@ -27,7 +27,7 @@ Public Class ArtikelDetailsBundle
 
     End Sub
 
-    Public Sub ShowArtikel(nArtikel As Artikel)
+    Public Sub ShowArtikel(nArtikel As Artikel) Implements IArtikelDetailForm.ShowArtikel
         Dim SQLCheck As String = ""
         'Wenn wir eine neue Detailsicht anzeigen, dann die Daten speichern.....
         If m_Artikel IsNot Nothing AndAlso nArtikel IsNot Nothing AndAlso (m_MainForm.AnsichtStatus = Belletra.Artikel.ArtikeluebersichtStatus.Bearbeiten OrElse m_MainForm.AnsichtStatus = Belletra.Artikel.ArtikeluebersichtStatus.Anlegen) AndAlso nArtikel.ArtikelIdent = m_Artikel.ArtikelIdent Then
@@ -89,7 +89,7 @@ Public Class ArtikelDetailsBundle
             colMwst.DisplayMember = "MwSt"
         End If
     End Sub
-    Public Sub SetDataChangesToMain()
+    Public Sub SetDataChangesToMain() Implements IArtikelDetailForm.SetDataChangesToMain
         ' EndEdit commits the row being edited; without it the last changed cell would not reach
         ' the table.
         bsBundle.EndEdit()

@@ -2,7 +2,7 @@ Imports Quatero.Basis.Forms
 
 Public Class ArtikelDetailsKasse
     Inherits Quatero.Basis.Forms.EvrovanForm
-    Implements Allgemein.IArtikelDetailForm
+    Implements IArtikelDetailForm
 
     Private m_Artikel As Artikel
     Private m_MainForm As ArtikelMain
@@ -24,7 +24,7 @@ Public Class ArtikelDetailsKasse
         m_MainForm = nMainForm
     End Sub
 
-    Public Sub ShowArtikel(ByVal nArtikel As Artikel)
+    Public Sub ShowArtikel(ByVal nArtikel As Artikel) Implements IArtikelDetailForm.ShowArtikel
         ' Pushes edits back to the main form only while it is editing or creating, and only when
         ' the same article is shown again; switching to another article skips this.
         If m_Artikel IsNot Nothing AndAlso nArtikel IsNot Nothing AndAlso (m_MainForm.AnsichtStatus = ArtikeluebersichtStatus.Bearbeiten OrElse m_MainForm.AnsichtStatus = ArtikeluebersichtStatus.Anlegen) AndAlso nArtikel.ArtikelIdent = m_Artikel.ArtikelIdent Then
@@ -76,7 +76,7 @@ Public Class ArtikelDetailsKasse
         lbl_Selektierte_Summe.Text = Artikel.GridSelektierteZeilenSummieren(grdKassenbelege, "Gesamt", "", "")
     End Sub
 
-    Public Sub SetDataChangesToMain()
+    Public Sub SetDataChangesToMain() Implements IArtikelDetailForm.SetDataChangesToMain
         ' Commits pending edits in the main binding source before the article is handed back.
         m_MainForm.bsArt.EndEdit()
         m_MainForm.ArtikelCurrentArtikel = m_Artikel
@@ -96,10 +96,10 @@ Public Class ArtikelDetailsKasse
 
 #Region "IArtikelDetailForm Members"
 
-    Public Property Artikel As Artikel Implements Allgemein.IArtikelDetailForm.Artikel
-    Public Sub RefreshAfterCancel() Implements Allgemein.IArtikelDetailForm.RefreshAfterCancel
+    Public Property Artikel As Artikel Implements IArtikelDetailForm.Artikel
+    Public Sub RefreshAfterCancel() Implements IArtikelDetailForm.RefreshAfterCancel
     End Sub
-    Public Property SqlRe As Quatero.Basis.Datenbank.SqlConnectResult Implements Allgemein.IArtikelDetailForm.SqlRe
+    Public Property SqlRe As Quatero.Basis.Datenbank.SqlConnectResult Implements IArtikelDetailForm.SqlRe
 #End Region
 
     Private Sub cmd_Drucken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_Drucken.Click

@@ -16,9 +16,9 @@ Public Class ArtikelDetailsLagerBuchungen
 
 #Region "Properties (public)"
 
-    Public Property Artikel As Artikel
+    Public Property Artikel As Artikel Implements IArtikelDetailForm.Artikel
 
-    Public Property SqlRe As SqlConnectResult
+    Public Property SqlRe As SqlConnectResult Implements IArtikelDetailForm.SqlRe
 
 #End Region
 
@@ -179,7 +179,7 @@ Public Class ArtikelDetailsLagerBuchungen
 
 #Region "IArtikelDetailForm implementation"
 
-    Private Overloads Sub ShowArtikel() Implements IArtikelDetailForm.ShowArtikel
+    Private Overloads Sub ShowArtikel()
         ShowArtikel(Nothing)
     End Sub
 

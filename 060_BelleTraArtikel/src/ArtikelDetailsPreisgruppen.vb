@@ -50,7 +50,7 @@ Public Class ArtikelDetailsPreisgruppen
 
 #Region "Publics"
 
-    Public Sub ShowArtikel(nArtikel As Artikel)
+    Public Sub ShowArtikel(nArtikel As Artikel) Implements IArtikelDetailForm.ShowArtikel
 
         Dim sql As String = ""
 
@@ -124,7 +124,7 @@ Public Class ArtikelDetailsPreisgruppen
 
     End Sub
 
-    Public Sub SetDataChangesToMain()
+    Public Sub SetDataChangesToMain() Implements IArtikelDetailForm.SetDataChangesToMain
 
         ' Commits an open cell or row edit so the pending values are in the DataTable before it is
         ' passed on.

@@ -41,7 +41,7 @@ Public Class ArtikelDetailsRechnungen
     ''' are pushed to the main form before reloading. A Nothing argument keeps the previous product,
     ''' but the grid is still reloaded.
     ''' </summary>
-    Public Sub ShowArtikel(ByVal nArtikel As Artikel)
+    Public Sub ShowArtikel(ByVal nArtikel As Artikel) Implements IArtikelDetailForm.ShowArtikel
         If (Not m_Artikel Is Nothing) AndAlso (Not nArtikel Is Nothing) Then
             If (m_MainForm.AnsichtStatus = ArtikeluebersichtStatus.Bearbeiten OrElse m_MainForm.AnsichtStatus = ArtikeluebersichtStatus.Anlegen) Then
                 If nArtikel.ArtikelIdent = m_Artikel.ArtikelIdent Then
@@ -185,7 +185,7 @@ Public Class ArtikelDetailsRechnungen
         End If
 
     End Sub
-    Public Sub SetDataChangesToMain()
+    Public Sub SetDataChangesToMain() Implements IArtikelDetailForm.SetDataChangesToMain
         ' EndEdit commits pending binding edits before the product is handed back to the main
         ' form.
         m_MainForm.bsArt.EndEdit()

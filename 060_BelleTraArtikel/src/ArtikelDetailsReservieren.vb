@@ -84,7 +84,7 @@ Public Class ArtikelDetailsReservieren
     ''' <summary>
     ''' Enthält oder legt das Artikel Objekt fest.
     ''' </summary>
-    Public Property Artikel() As Artikel
+    Public Property Artikel() As Artikel Implements IArtikelDetailForm.Artikel
         Get
             Return m_Artikel
         End Get
@@ -111,10 +111,10 @@ Public Class ArtikelDetailsReservieren
         End If
     End Sub
 
-    Public Sub RefreshAfterCancel()
+    Public Sub RefreshAfterCancel() Implements IArtikelDetailForm.RefreshAfterCancel
     End Sub
 
-    Public Sub SetDataChangesToMain()
+    Public Sub SetDataChangesToMain() Implements IArtikelDetailForm.SetDataChangesToMain
         ' EndEdit commits pending binding edits before the article goes back to the main form.
         m_MainForm.bsArt.EndEdit()
         m_MainForm.ArtikelCurrentArtikel = m_Artikel
@@ -139,7 +139,7 @@ Public Class ArtikelDetailsReservieren
     End Sub
 
 
-    Public Property SqlRe As Quatero.Basis.Datenbank.SqlConnectResult
+    Public Property SqlRe As Quatero.Basis.Datenbank.SqlConnectResult Implements IArtikelDetailForm.SqlRe
 
 #End Region
 End Class

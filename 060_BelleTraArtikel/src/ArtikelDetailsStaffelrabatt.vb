@@ -40,7 +40,7 @@ Public Class ArtikelDetailsStaffelrabatt
 
     End Sub
 
-    Public Sub ShowArtikel(nArtikel As Artikel)
+    Public Sub ShowArtikel(nArtikel As Artikel) Implements IArtikelDetailForm.ShowArtikel
         Dim Fehler As String = ""
         If m_Artikel IsNot Nothing AndAlso nArtikel IsNot Nothing Then
             If m_MainForm.AnsichtStatus = ArtikeluebersichtStatus.Bearbeiten OrElse m_MainForm.AnsichtStatus = ArtikeluebersichtStatus.Anlegen Then
@@ -101,7 +101,7 @@ Public Class ArtikelDetailsStaffelrabatt
         End If
 
     End Sub
-    Public Sub SetDataChangesToMain()
+    Public Sub SetDataChangesToMain() Implements IArtikelDetailForm.SetDataChangesToMain
         ' Commits a pending row edit before the table is handed to the main form.
         bsRabattstaffel.EndEdit()
         If m_SqlRe IsNot Nothing Then

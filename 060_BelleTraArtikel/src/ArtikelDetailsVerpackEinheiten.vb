@@ -34,7 +34,7 @@ Public Class ArtikelDetailsVerpackEinheiten
         m_Artikel = nArtikel
         m_MainForm = nMainForm
     End Sub
-    Public Sub ShowArtikel(ByVal nArtikel As Artikel)
+    Public Sub ShowArtikel(ByVal nArtikel As Artikel) Implements IArtikelDetailForm.ShowArtikel
         ' Push pending edits back to the main form only when the same article is shown again in
         ' edit or create mode.
         If Not m_Artikel Is Nothing AndAlso Not nArtikel Is Nothing AndAlso (m_MainForm.AnsichtStatus = ArtikeluebersichtStatus.Bearbeiten OrElse m_MainForm.AnsichtStatus = ArtikeluebersichtStatus.Anlegen) AndAlso nArtikel.ArtikelIdent = m_Artikel.ArtikelIdent Then
@@ -81,7 +81,7 @@ Public Class ArtikelDetailsVerpackEinheiten
         setDeleteItemsEnabled()
         grdVerpackEinheiten.Enabled = False
     End Sub
-    Public Sub SetDataChangesToMain()
+    Public Sub SetDataChangesToMain() Implements IArtikelDetailForm.SetDataChangesToMain
         ' Commits an open cell edit before the table is handed to the main form.
         bsVerpackEinheiten.EndEdit()
         If Not m_SqlRe Is Nothing Then

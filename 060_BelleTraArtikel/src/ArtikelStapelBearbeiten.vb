@@ -275,7 +275,7 @@ Public Class ArtikelStapelBearbeiten
         LoadFormular()
     End Sub
 
-    Public Property ArtikelStapelOption() As ArtikelStapelOption
+    Public Property ArtikelStapelOption() As ArtikelStapelOption Implements IArtikelStapelFOrm.ArtikelStapelOption
         Get
             Return m_ArtikelStapelOption
         End Get

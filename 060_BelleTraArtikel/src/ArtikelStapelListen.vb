@@ -76,7 +76,7 @@ Public Class ArtikelStapelListen
         Return Nothing
     End Function
 
-    Public Property ArtikelStapelOption As ArtikelStapelOption
+    Public Property ArtikelStapelOption As ArtikelStapelOption Implements IArtikelStapelFOrm.ArtikelStapelOption
         Get
             Return m_ArtikelStapelOption
         End Get

@@ -16,7 +16,7 @@ Public Class ArtikelStapelLoeschen
         InitializeComponent()
     End Sub
 
-    Public Sub SetAnsicht(nArtikelStapelOption As ArtikelStapelOption)
+    Public Sub SetAnsicht(nArtikelStapelOption As ArtikelStapelOption) Implements IArtikelStapelFOrm.SetAnsicht
         m_ArtikelStapelOption = nArtikelStapelOption
         LoadFormular()
 

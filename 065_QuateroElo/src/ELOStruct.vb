@@ -28,6 +28,16 @@ Public Class ELOStruct
         MATERIALBEDARFSLISTE = 7
         KUNDENDIENSTBERICHT = 8
         ARBEITSAUFTRÄGE = 9
+        ' The places of the print engine's (092) Regie and project invoices by the kind of section they
+        ' bill, and of proofs of work.
+        Deckblatt = 10
+        Fremd_Lohn = 11
+        Regielohn = 12
+        Lohn_Stunden = 13
+        mehrere_Auftraege = 14
+        Hauptabschnitt = 15
+        Bau = 16
+        Leistungsnachweis = 17
     End Enum
     Public Enum AblageortKreditor
         BESTELLUNG = 0

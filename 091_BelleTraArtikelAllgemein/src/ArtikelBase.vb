@@ -109,7 +109,7 @@ Public Class ArtikelBase
                         If Not rowVorh AndAlso Not CBool(isbnBarsortiment) Then
                             '--> Barsortiment-Einstellung beachten!
                             Dim strToolsLib As String
-                            Dim c As New Basis.clsEAN
+                            Dim c As New LiBraSBiblio.clsEAN
 
                             Try
                                 ISBN = Mid$(InStr(3, c.FormatISBN(ISBN), "-"), ISBN)
@@ -316,7 +316,7 @@ Public Class ArtikelBase
         End Get
         Set(ByVal value As String)
             m_ISBN = value
-            Dim c As New clsEAN
+            Dim c As New LiBraSBiblio.clsEAN
             c.Value = value
             ' A valid ISBN also sets the formatted ISBN_Text, while an invalid value is copied
             ' unchanged. Only this setter does so; Nachlesen bypasses it.
@@ -2156,7 +2156,7 @@ Public Class ArtikelBase
     End Function
 
     Public Function GetBestandLieferant(LieferantNr As Long) As Double
-        Dim obj As Basis.OnlineBibBase.clsBaseLiBraSArtikel = GetOnlineBibArtikelObjekt(LieferantNr, True)
+        Dim obj As LiBraSBiblio.clsBaseLiBraSArtikel = GetOnlineBibArtikelObjekt(LieferantNr, True)
         If Not obj Is Nothing Then
 
             Return obj.MengeLieferbar
@@ -2184,7 +2184,7 @@ Public Class ArtikelBase
     End Function
 
     Public Function DownloadCover() As Boolean
-        Dim bkoeresult As Basis.OnlineBibBase.clsBaseLiBraSArtikel = Nothing
+        Dim bkoeresult As LiBraSBiblio.clsBaseLiBraSArtikel = Nothing
         Dim baseKoe As LiBraSBiblio.clsBaseLiBraSArtikelImport = GlobalVar.OnlineSuche.getKoeBratavanObject(False)
 
         If Not baseKoe Is Nothing AndAlso baseKoe.DBAktiv Then
@@ -2227,10 +2227,10 @@ Public Class ArtikelBase
     End Function
 
     Public Function GetOnlineBibArtikelObjekt(LieferantNr As Long, MitBestandsAbfrage As Boolean, _
-                                      Optional MitBild As Boolean = False) As Basis.OnlineBibBase.clsBaseLiBraSArtikel
+                                      Optional MitBild As Boolean = False) As LiBraSBiblio.clsBaseLiBraSArtikel
 
         'Ergebnis Liste!
-        Dim OlinelinfoBestellartikel As Basis.OnlineBibBase.clsBaseLiBraSArtikel = Nothing
+        Dim OlinelinfoBestellartikel As LiBraSBiblio.clsBaseLiBraSArtikel = Nothing
         Dim obj_Bestelladr As BelleTra.Adressen.Allgemein.Adresse = Nothing
         Dim bAlreadyChecked As Boolean = False
 
@@ -2326,7 +2326,7 @@ Public Class ArtikelBase
             ' the direct dispatch returned no result.
             If OlinelinfoBestellartikel Is Nothing And LieferantNr > 0 Then
 
-                obj_Bestelladr = New BelleTra.Adressen.Allgemein.Adresse(LieferantNr, BelleTra.Adressen.Allgemein.AdrGruppe._3_Lieferanten, BelleTra.Adressen.Allgemein.EingrenzungSuche.Keine)
+                obj_Bestelladr = New BelleTra.Adressen.Allgemein.Adresse(LieferantNr, BelleTra.Adressen.Allgemein.AdrGruppe.Lieferant, BelleTra.Adressen.Allgemein.EingrenzungSuche.Keine)
                 obj_Bestelladr.Nachlesen()
 
                 If obj_Bestelladr.Datengeladen Then
@@ -2440,13 +2440,13 @@ Public Class ArtikelBase
                 Dim objReq As LiBraSBiblio.BaseUmbreitOlaResponse = baseUmbreit.StartWebOlaLiBraS(ISBN, 99)
                 If (objReq.isError = False) Then
                     If OlinelinfoBestellartikel Is Nothing Then
-                        OlinelinfoBestellartikel = New Basis.OnlineBibBase.clsBaseLiBraSArtikel
+                        OlinelinfoBestellartikel = New LiBraSBiblio.clsBaseLiBraSArtikel
                     End If
 
-                    If Not OlinelinfoBestellartikel.AbgerufenVon = Basis.OnlineBibBase.clsBaseLiBraSArtikel.eAbgerufenVonType._Umbreit Then
+                    If Not OlinelinfoBestellartikel.AbgerufenVon = LiBraSBiblio.clsBaseLiBraSArtikel.eAbgerufenVonType._Umbreit Then
 
                         If obj_Bestelladr Is Nothing Then
-                            obj_Bestelladr = New BelleTra.Adressen.Allgemein.Adresse(LieferantNr, BelleTra.Adressen.Allgemein.AdrGruppe._3_Lieferanten, BelleTra.Adressen.Allgemein.EingrenzungSuche.Keine)
+                            obj_Bestelladr = New BelleTra.Adressen.Allgemein.Adresse(LieferantNr, BelleTra.Adressen.Allgemein.AdrGruppe.Lieferant, BelleTra.Adressen.Allgemein.EingrenzungSuche.Keine)
                             obj_Bestelladr.Nachlesen()
                         End If
 
@@ -2455,7 +2455,7 @@ Public Class ArtikelBase
                         ' below are added.
                         If obj_Bestelladr.Datengeladen AndAlso obj_Bestelladr.BarsortimentProfilEnum = Basis.AdressEnums.eBarsortimentProfil.Umbreit Then
 
-                            OlinelinfoBestellartikel = New Basis.OnlineBibBase.clsBaseLiBraSArtikel
+                            OlinelinfoBestellartikel = New LiBraSBiblio.clsBaseLiBraSArtikel
                             OlinelinfoBestellartikel.MengeLieferbar = objReq.response.liefermenge
                             OlinelinfoBestellartikel.Meldenummer = objReq.response.meldenummer
                             OlinelinfoBestellartikel.Meldeschlüssel = objReq.response.meldenummer
@@ -2485,12 +2485,12 @@ Public Class ArtikelBase
         If Not Datentypen.UtilString.IsStringLeer(Me.ISBN) Then
             ' Only ISBN-10, ISBN-13 and EAN keys are sent to the online search. Other keys leave
             ' result False.
-            Dim keytype As WhichKeyType = LiBraSBiblio.modArtikel.WhichKey(Me.ISBN.Replace("-", ""))
+            Dim keytype As LiBraSBiblio.WhichKeyType = LiBraSBiblio.modArtikel.WhichKey(Me.ISBN.Replace("-", ""))
 
             Select Case keytype
-                Case WhichKeyType.ISBN10,
-                     WhichKeyType.ISBN13,
-                     WhichKeyType.EAN
+                Case LiBraSBiblio.WhichKeyType.ISBN,
+                     LiBraSBiblio.WhichKeyType.ISBN13,
+                     LiBraSBiblio.WhichKeyType.EAN
                     result = GlobalVar.OnlineSuche.SEARCH_ISBN(Me.ISBN.Replace("-", ""), False, True, False, False)
 
             End Select
@@ -2510,12 +2510,12 @@ Public Class ArtikelBase
 
     End Function
 
-    Public Function ToBibArtikel() As Basis.OnlineBibBase.clsBaseLiBraSArtikel
-        Dim BInfo As New Basis.OnlineBibBase.clsBaseLiBraSArtikel()
+    Public Function ToBibArtikel() As LiBraSBiblio.clsBaseLiBraSArtikel
+        Dim BInfo As New LiBraSBiblio.clsBaseLiBraSArtikel()
 
         Try
             With BInfo
-                .AbgerufenVon = Basis.OnlineBibBase.clsBaseLiBraSArtikel.eAbgerufenVonType._LiBra
+                .AbgerufenVon = LiBraSBiblio.clsBaseLiBraSArtikel.eAbgerufenVonType._LiBra
                 .Artikelident = ArtikelIdent
                 .Auflage = Auflage
                 .Autor = Autor
@@ -2527,21 +2527,21 @@ Public Class ArtikelBase
                 ' unread object has an empty list.
                 If isBundleArtikel Then
 
-                    .ContainedBundleArtikel = New Basis.OnlineBibBase.clsBundleCollection
-                    Dim c As Basis.OnlineBibBase.clsBundleArtikel
+                    .ContainedBundleArtikel = New LiBraSBiblio.clsBundleCollection
+                    Dim c As LiBraSBiblio.clsBundleArtikel
                     For Each r As ArtikelBundleDaten In BundleDaten
-                        c = New Basis.OnlineBibBase.clsBundleArtikel
+                        c = New LiBraSBiblio.clsBundleArtikel
                         c.Anzahl = r.Anzahl
                         c.Artikelnummer = r.EAN
                         c.Leistungsart = r.Leistungsart
-                        c.Preise.AddArtikelPreis(New Basis.OnlineBibBase.clsArtikelPreis(r.VK, Basis.Variables.GlobalVar.HausWährung, r.MWST))
+                        c.Preise.AddArtikelPreis(New LiBraSBiblio.clsArtikelPreis(r.VK, Basis.Variables.GlobalVar.HausWährung, r.MWST))
                         c.Titel = r.Bezeichnung
                         c.Zolltarifnummer = r.Zollwarennummer
                     Next
 
                 End If
 
-                .EAN = New clsEAN
+                .EAN = New LiBraSBiblio.clsEAN
                 .EAN.Value = Me.ISBN
                 .EbookFormat = Me.EbookFormat
                 .Einband = Me.Einband
@@ -2894,7 +2894,7 @@ Public Class ArtikelBase
     End Function
 
     Public Shared Function WhichKey(ByVal Suchbegriff As String, _
-    Optional ByVal Liefer0BeiUnbekannt As Boolean = False) As Basis.WhichKeyType
+    Optional ByVal Liefer0BeiUnbekannt As Boolean = False) As LiBraSBiblio.WhichKeyType
         Return LiBraSBiblio.modArtikel.WhichKey(Suchbegriff, Liefer0BeiUnbekannt)
     End Function
 

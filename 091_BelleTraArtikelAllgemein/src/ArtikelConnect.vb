@@ -558,7 +558,7 @@ Public Class PriceInfo
         Me.m_Staffelrabatt = getStaffelrabatt() 'aus Artikel-Staffelrabatte
         If Not Me.Param_KundenrabattIgnorieren Then
             Dim r As Adressen.Allgemein.AdrConnect.KundeRabatt_Result = getStaffelrabatt_Kunde() '- Kundennummer erforderlich
-            If r.RabattTyp = Adressen.Allgemein.AdrConnect.KundeRabatt_Result.eKundeRabattTyp.Staffelrabatt_Kunde Then
+            If r.RabattTyp = Adressen.Allgemein.AdrConnect.KundeRabatt_Result.eKundeRabattTyp.GlobalerStaffelrabatt Then
                 ' The customer discount arrives as a percent and is divided by 100. A result
                 ' below 0.01 means the raw value was already a fraction, so it is scaled back.
                 ' A result above 1 is divided once more. Examples: raw 10 gives 0.10, raw 0.1
@@ -569,7 +569,7 @@ Public Class PriceInfo
                 ElseIf m_StaffelRabatt_Kunde > 1.0 Then
                     Me.m_StaffelRabatt_Kunde = Me.m_StaffelRabatt_Kunde / 100.0
                 End If
-            ElseIf r.RabattTyp = Adressen.Allgemein.AdrConnect.KundeRabatt_Result.eKundeRabattTyp.Kundenrabatt Then
+            ElseIf r.RabattTyp = Adressen.Allgemein.AdrConnect.KundeRabatt_Result.eKundeRabattTyp.StandardKundeRabatt Then
                 Me._Standardrabatt_Kunde = r.Rabatt / 100.0 'von Kunden-Tabelle
                 If Me._Standardrabatt_Kunde < 0.01 Then
                     Me._Standardrabatt_Kunde = Me._Standardrabatt_Kunde * 100.0
@@ -637,7 +637,7 @@ Public Class PriceInfo
 
     Private Sub loadKundenpreise()
         Dim tbl As New DataTable
-        Dim Kunde As New Adressen.Allgemein.Adresse(Me.m_KundenNummer, Adressen.Allgemein.AdrGruppe.Kunden, Adressen.Allgemein.EingrenzungSuche.Keine)
+        Dim Kunde As New Adressen.Allgemein.Adresse(Me.m_KundenNummer, Adressen.Allgemein.AdrGruppe.Kunde, Adressen.Allgemein.EingrenzungSuche.Keine)
         Kunde.Nachlesen()
         If Kunde.Datengeladen Then
             'VK - Preisgruppe
@@ -789,4 +789,107 @@ Public Class RabattInfo
         Me.Rabatt = Rabatt
         Me.RabattTyp = Typ
     End Sub
+End Class
+
+''' <summary>
+''' Data access of the articles shared by the article parts (the screens' ArtikelConnect in
+''' BelleTra.Artikel builds on it): the connector, the article search, the free article number and
+''' deleting an article.
+''' </summary>
+Public Class ArtikelConnect
+    Public Shared Property SqlConnector As Quatero.Basis.Datenbank.SqlConnector = New Quatero.Basis.Datenbank.SqlConnector
+
+    ''' <summary>Which fields the tree search (procedure ArtikelSucheBaum) looks in.</summary>
+    Public Enum ArtikelSuchFelderOption
+        Standartsatz_Artikelnummer = 0
+        Baumsuche = 1
+    End Enum
+
+    Public Structure ArtikelLöschenResult
+        Public Property Artikelident As Long
+        Public Property Gelöscht As Boolean
+        Public Property ReturnCode As Integer
+        Public Property ReturnText As String
+    End Structure
+
+    ''' <summary>True when the program runs inside the Access front end.</summary>
+    Public Shared Function isAccessAktiv() As Boolean
+        Return App.AccessApplication IsNot Nothing
+    End Function
+
+    ''' <summary>
+    ''' Finds articles by a search word: an ISBN/EAN (dashes ignored, an ISBN-10 also as its EAN) or
+    ''' an article number exactly, an ident with Eingrenzung ArtikelIdent, otherwise Matchcode and
+    ''' Bezeichnung beginning with the word (anywhere with VolltextSuche; also Autor and Verlag with
+    ''' AlleFelderDurchsuchen). An ISBN/EAN not found is looked up online once when
+    ''' ForceOnlineSuche is set.
+    ''' </summary>
+    Public Shared Function DatenSuche(SuchBegriff As String, AlleFelderDurchsuchen As Boolean, Optional Eingrenzung As EingrenzungSuche = EingrenzungSuche.Keine,
+                                      Optional ForceOnlineSuche As Boolean = False, Optional VolltextSuche As Boolean = False, Optional DeaktiveArtikelUnterdrücken As Boolean = True) As DataTable
+        SuchBegriff = If(SuchBegriff, "").Trim
+        Dim cmd As SqlCommand = SqlConnector.CreateSqlCommand
+        Dim where As String
+        Dim isIsbn As Boolean = False
+        If Eingrenzung = EingrenzungSuche.ArtikelIdent Then
+            where = "Artikelident=@Ident"
+            cmd.Parameters.AddWithValue("@Ident", UtilInt.NZ(Val(SuchBegriff)))
+        Else
+            Dim nr As String = SuchBegriff.Replace("-", "")
+            Select Case LiBraSBiblio.modArtikel.WhichKey(nr)
+                Case LiBraSBiblio.WhichKeyType.ISBN, LiBraSBiblio.WhichKeyType.ISBN13, LiBraSBiblio.WhichKeyType.EAN
+                    isIsbn = True
+                    where = "(REPLACE(ISBN,'-','')=@Nr OR REPLACE(ISBN,'-','')=@Ean)"
+                    cmd.Parameters.AddWithValue("@Nr", nr)
+                    cmd.Parameters.AddWithValue("@Ean", If(nr.Length = 10, LiBraSBiblio.modString.ISBN_to_EAN(nr), nr))
+                Case LiBraSBiblio.WhichKeyType.eIsArtikelnummer
+                    where = "Artikelnummer=@Nr"
+                    cmd.Parameters.AddWithValue("@Nr", SuchBegriff)
+                Case Else
+                    Dim wort As String = If(VolltextSuche, "%", "") & SuchBegriff & "%"
+                    where = "(Matchcode LIKE @Wort OR Bezeichnung LIKE @Wort OR Artikelnummer=@Nr OR EigeneArtikelNummer=@Nr" &
+                        If(AlleFelderDurchsuchen, " OR Autor LIKE @Wort OR Verlag LIKE @Wort", "") & ")"
+                    cmd.Parameters.AddWithValue("@Wort", wort)
+                    cmd.Parameters.AddWithValue("@Nr", SuchBegriff)
+            End Select
+        End If
+        If DeaktiveArtikelUnterdrücken Then where &= " AND ISNULL(Artikel_deaktiv,0)=0"
+        cmd.CommandText = "SELECT Artikelident, Artikelnummer, ISBN, Matchcode, Bezeichnung, Autor, Verlag, VK, Bestand FROM Artikel WHERE " & where & " ORDER BY Matchcode"
+        Dim dt As DataTable = SqlConnector.GetData(cmd, False)
+        If isIsbn AndAlso ForceOnlineSuche AndAlso (dt Is Nothing OrElse dt.Rows.Count = 0) Then
+            If GlobalVar.OnlineSuche.SEARCH_ISBN(SuchBegriff.Replace("-", ""), False, True, False, False) Then dt = SqlConnector.GetData(cmd, False)
+        End If
+        Return dt
+    End Function
+
+    ''' <summary>
+    ''' The next free article number: "A" and seven digits, one above the highest such number in
+    ''' Artikel (procedure NeueArtikelNummer). The ident of the article asking is not needed.
+    ''' </summary>
+    Public Shared Function ArtikelFreieNummerSuchen(Artikelident As Object) As String
+        Return LiBraS.Artikel.Datenzugriff.clsArtikel.NeueArtikelnummer()
+    End Function
+
+    ''' <summary>
+    ''' Deletes an article with its EANs, purchase data and bundle positions. An article with
+    ''' stock bookings or goods receipts stays (ReturnCode 100).
+    ''' </summary>
+    Public Shared Function ArtikelLöschen(Artikelident As Long, Optional MeldungAusgeben As Boolean = True) As ArtikelLöschenResult
+        Dim result As New ArtikelLöschenResult With {.Artikelident = Artikelident}
+        If ArtikelBase.HasBestandsbuchungen(Artikelident) OrElse ArtikelBase.HasWareneingänge(Artikelident) Then
+            result.ReturnCode = 100
+            result.ReturnText = "Der Artikel hat Bestandsbuchungen oder Wareneingänge - Löschen nicht möglich"
+        Else
+            Dim cmd As SqlCommand = SqlConnector.CreateSqlCommand
+            cmd.Parameters.AddWithValue("@Artikelident", Artikelident)
+            cmd.CommandText = "DELETE FROM Artikel_EAN WHERE Artikelident=@Artikelident; DELETE FROM [Artikel Einkauf] WHERE Artikelident=@Artikelident; " &
+                "DELETE FROM Artikel_Bundle WHERE KopfArtikelident=@Artikelident; DELETE FROM Artikel WHERE Artikelident=@Artikelident"
+            cmd.ExecuteNonQuery()
+            result.Gelöscht = True
+            Belletra.Basis.Logging.Anlegen("Artikel " & Artikelident & " gelöscht", Belletra.Basis.Logging.LibrasModul.ArtikelStamm)
+        End If
+        If Not result.Gelöscht AndAlso MeldungAusgeben Then
+            MsgBox(result.ReturnText & vbNewLine & "Artikel " & Artikelident & " wurde nicht gelöscht!", MsgBoxStyle.Exclamation, "Hinweis")
+        End If
+        Return result
+    End Function
 End Class

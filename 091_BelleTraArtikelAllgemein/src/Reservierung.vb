@@ -33,7 +33,7 @@ Public Class Reservierung
     Private _KopfDaten As Datenzugriff.tblArtikel_KundenReservierung.Artikel_KundenReservierungRow = Nothing
 
     Private posDatenGeladen As Boolean = False
-    Private da_Pos As New Artikel_KundenReservierung_DetailsTableAdapter
+    Private da_Pos As New tblArtikel_KundenReservierung_DetailsTableAdapters.Artikel_KundenReservierung_DetailsTableAdapter
     Private _PosDaten As Datenzugriff.tblArtikel_KundenReservierung_Details.Artikel_KundenReservierung_DetailsRow
     Private allePosDatenGeladen As Boolean = False
     Private _AllePosDaten As Datenzugriff.tblArtikel_KundenReservierung_Details.Artikel_KundenReservierung_DetailsDataTable
@@ -47,8 +47,8 @@ Public Class Reservierung
     Private _BundleDaten As Datenzugriff.tblArtikel_KundenReservierung_Details_Bundle.Artikel_KundenReservierung_Details_BundleDataTable
 
     Private SonstDatenGeladen As Boolean = False
-    Private da_SonstDaten As New tblArtikel_Kundenreservierungen_Details_SonstDatenTableAdapters.Artikel_KundenReservierung_Details_SonstDatenTableAdapter
-    Private _SonstDaten As tblArtikel_Kundenreservierungen_Details_SonstDaten.Artikel_KundenReservierung_Details_SonstDatenDataTable
+    Private da_SonstDaten As New tblArtikel_KundenReservierung_Details_SonstDatenTableAdapters.Artikel_KundenReservierung_Details_SonstDatenTableAdapter
+    Private _SonstDaten As tblArtikel_KundenReservierung_Details_SonstDaten.Artikel_KundenReservierung_Details_SonstDatenDataTable
 
     Private KundenadresseDatenGeladen As Boolean = False
     Private _KundenAdresse As Adresse
@@ -226,11 +226,11 @@ Public Class Reservierung
     ''' <summary>
     ''' Nachgelesene ResSonstDaten
     ''' </summary>
-    Public ReadOnly Property ResSonstDaten() As tblArtikel_Kundenreservierungen_Details_SonstDaten.Artikel_KundenReservierung_Details_SonstDatenDataTable
+    Public ReadOnly Property ResSonstDaten() As tblArtikel_KundenReservierung_Details_SonstDaten.Artikel_KundenReservierung_Details_SonstDatenDataTable
         Get
             If Not SonstDatenGeladen And OK Then
                 Try
-                    _SonstDaten = da_SonstDaten.GetDataByResVorgangLfdNr(VorgangNr, LfdNr)
+                    _SonstDaten = da_SonstDaten.GetDataByResNr_LfdNr(VorgangNr, LfdNr)
                 Catch ex As Exception
                     _SonstDaten = Nothing
                 End Try
@@ -281,7 +281,7 @@ Public Class Reservierung
             If Not KundenadresseDatenGeladen And OK Then
                 ' A missing head raises here and leaves KundenAdresse as Nothing.
                 Try
-                    _KundenAdresse = New Adresse(KopfDaten.KundenNr, AdrGruppe.Kunden)
+                    _KundenAdresse = New Adresse(KopfDaten.KundenNr, AdrGruppe.Kunde)
                     _KundenAdresse.Nachlesen()
                 Catch ex As Exception
                     _KundenAdresse = Nothing
@@ -348,6 +348,14 @@ Public Class Reservierung
 
         KundenadresseDatenGeladen = False
     End Function
+
+    ''' <summary>The article of the position; 0 without one.</summary>
+    Public ReadOnly Property Artikelident As Long
+        Get
+            If PosDaten Is Nothing Then Return 0
+            Return PosDaten.ArtikelIdent
+        End Get
+    End Property
 
     Public ReadOnly Property ReservierungsNummer() As String
         Get
@@ -524,7 +532,7 @@ Public Class Reservierung
         Get
             Try
                 ' A missing head raises here and counts as not KulturPass.
-                If Not IsStringLeer(KopfDaten.KulturPass_OrderID) Then Return True
+                If Not UtilString.IsStringLeer(KopfDaten.KulturPass_OrderID) Then Return True
             Catch
             End Try
             Return False
@@ -625,7 +633,7 @@ Public Class Reservierung
         If Artikelident > 0 Then
             Dim Art As New ArtikelBase(Artikelident)
             Art.Nachlesen()
-            If (Not PosDaten Is Nothing) AndAlso (Not IsStringLeer(PosDaten.VE_EAN)) Then
+            If (Not PosDaten Is Nothing) AndAlso (Not UtilString.IsStringLeer(PosDaten.VE_EAN)) Then
                 Art.VE_Nachlesen(PosDaten.VE_EAN)
             End If
             Return Art
@@ -650,7 +658,7 @@ Public Class Reservierung
         Dim res As String = vbCrLf & "Bestellt oder Geliefert " & vbCrLf
         If dta IsNot Nothing AndAlso dta.Rows.Count > 0 Then
             ' Only the first entry shows an empty Abholername as stock ("Lager").
-            If IsStringLeer(dta.Rows(0).Item("Name")) Then
+            If UtilString.IsStringLeer(dta.Rows(0).Item("Name")) Then
                 res &= dta.Rows(0).Item("Menge").ToString & " mal für Lager"
             Else
                 res &= dta.Rows(0).Item("Menge").ToString & " mal für " & dta.Rows(0).Item("Name")
@@ -706,7 +714,7 @@ Public Class Reservierung
 
                     End If
                     'LagerBuchen
-                    If GlobalVar.LiBraSRegistierung.Lagerverwaltung Then
+                    If Basis.Variables.GlobalVar.LiBraSRegistierung.Lagerverwaltung Then
 
 
                     Else
@@ -823,8 +831,8 @@ Public Class Reservierung
     ''' new entry only after Reload.
     ''' </summary>
     Public Sub AddReservierungDetailSonstDaten(ReservNr As String, ReservLfdNr As Integer, Art As Byte, MAKürzel As String, InfoText As String)
-        Dim da As New tblArtikel_Kundenreservierungen_Details_SonstDatenTableAdapters.Artikel_KundenReservierung_Details_SonstDatenTableAdapter
-        Dim dta As New tblArtikel_Kundenreservierungen_Details_SonstDaten.Artikel_KundenReservierung_Details_SonstDatenDataTable
+        Dim da As New tblArtikel_KundenReservierung_Details_SonstDatenTableAdapters.Artikel_KundenReservierung_Details_SonstDatenTableAdapter
+        Dim dta As New tblArtikel_KundenReservierung_Details_SonstDaten.Artikel_KundenReservierung_Details_SonstDatenDataTable
 
         ' Empty text writes nothing.
         If InfoText <> "" Then

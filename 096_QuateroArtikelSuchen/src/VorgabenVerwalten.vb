@@ -2,7 +2,7 @@
 ''' Keeps one settings instance (Artikel_GlobalVar) of this part for the process, read on first
 ''' use and read again after globalVorgabenNachlesen.
 ''' </summary>
-Friend Class VorgabenVerwalten
+Public Class VorgabenVerwalten
     Private Shared m_globalVar As Artikel_GlobalVar
 
     Public Shared Sub globalVorgabenNachlesen()

@@ -841,4 +841,21 @@ Public Class clsBaseLiBraSArtikel
         ' Init has to run here, because the collections start as Nothing.
         Init()
     End Sub
+    ''' <summary>Where the data were read: the own article data (_LiBra) or a wholesaler's catalogue.</summary>
+    Public Enum eAbgerufenVonType
+        _Unbekannt = 0
+        _LiBra
+        _Umbreit
+    End Enum
+    Public Property AbgerufenVon As eAbgerufenVonType
+
+    ''' <summary>A wholesaler's availability answer (OLA): quantity deliverable, message number and text.</summary>
+    Public Property MengeLieferbar As Double
+    Public Property Meldenummer As String = ""
+    Public Property Meldetext As String = ""
+    Public Property UmbreitZentrallagerRabatt As Double
+    Public Property isUmbreitZentrallagerArtikel As Boolean
+    Public Property HauptLesemotivCode As String = ""
+    Public Property NebenlesemotivCode As String = ""
+
 End Class

@@ -322,4 +322,7 @@ Public MustInherit Class clsBaseLiBraSArtikelImport
     ''' </summary>
     Friend Overridable Sub GefundeneDatenÜbernehmen(Optional ByVal mitBild As Boolean = False)
     End Sub
+    ''' <summary>True when the source is set up and its connection opened (set by clsCDBib when it hands the source out).</summary>
+    Public Property DBAktiv As Boolean
+
 End Class

@@ -10,6 +10,7 @@ Imports Quatero.Basis.basImportVorgaben
 
 <ComClass(clsCDBib.ClassId, clsCDBib.InterfaceId, clsCDBib.EventsId)> _
 Public Class clsCDBib
+    Implements IDisposable
 
 #Region "COM-GUIDs"
     ''' <summary>
@@ -166,6 +167,12 @@ Public Class clsCDBib
         Catch ex As Exception
 
         End Try
+    End Sub
+
+    ''' <summary>As New(); without MitInfoIcon the info window's tray icon stays hidden.</summary>
+    Public Sub New(MitInfoIcon As Boolean)
+        Me.New()
+        If Not MitInfoIcon Then disableNotifyIcon()
     End Sub
 
     Public Sub Init(Optional ByVal RegistryFirma As String = "dordeRel-Buch")
@@ -1522,6 +1529,55 @@ Public Class clsCDBib
         objInfoForm.NotifyIcon1.Visible = False
     End Sub
 
+#End Region
+
+#Region "Quellen einzeln"
+    ''' <summary>
+    ''' A catalogue source set up by the first row of its table for this installation (ProgID), with
+    ''' DBAktiv telling whether its connection opened; Nothing when the source has no row.
+    ''' </summary>
+    Private Function Quelle(obj As clsBaseLiBraSArtikelImport, Tabelle As String) As clsBaseLiBraSArtikelImport
+        Try
+            Dim ds As DataSet = OpenRecordset("SELECT * FROM " & Tabelle & " WHERE ProgID='" & Replace(ProgID, "'", "''") & "' ORDER BY SortID")
+            If ds.Tables(0).Rows.Count = 0 Then Return Nothing
+            Dim r As DataRow = ds.Tables(0).Rows(0)
+            obj.ProgID = ProgID
+            obj.LieferantNr = r.Item("Lieferantnr")
+            obj.CDDB = r.Item("CDDB").ToString
+            obj.WebLogin = r.Item("login").ToString
+            obj.WebPwd = r.Item("pwd").ToString
+            obj.DBAktiv = obj.OpenDatabase()
+            Return obj
+        Catch ex As Exception
+            Return Nothing
+        End Try
+    End Function
+
+    Public Function getUmbreitObject() As clsUmbreitAPI
+        Return Quelle(New clsUmbreitAPI, "Artikel_Umbreit_Biblio")
+    End Function
+
+    Public Function getKNVObject() As clsZeitfrachtAPI
+        Return Quelle(New clsZeitfrachtAPI, "Artikel_KNV_Biblio")
+    End Function
+
+    Public Function getVlbObject() As clsVLBAPI
+        Return Quelle(New clsVLBAPI, "Artikel_VLB_Biblio")
+    End Function
+
+    ''' <summary>Könemann (isKoe) or Bratavan, through the catalogue interface both use.</summary>
+    Public Function getKoeBratavanObject(isKoe As Boolean) As clsBaseLiBraSArtikelImport
+        Return Quelle(New clsLIBRIKOEAPI, If(isKoe, "Artikel_KOE_Biblio", "Artikel_Bratavan_Biblio"))
+    End Function
+
+    Public Function getBuchbutlerObject() As clsBuchButlerAPI
+        Return Quelle(New clsBuchButlerAPI, "Artikel_Buchbutler_Biblio")
+    End Function
+
+    ''' <summary>Closes the connection to the LiBraS database.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If _objCon IsNot Nothing Then _objCon.Close()
+    End Sub
 #End Region
 
 End Class 'End Klasse clsCDBib

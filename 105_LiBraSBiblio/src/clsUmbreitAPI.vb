@@ -4,6 +4,7 @@
 ''' </summary>
 Public Class clsUmbreitAPI
     Inherits clsBaseLiBraSArtikelImport
+    Implements IDisposable
     ''' <summary>
     ''' Holds the last search answer split at carriage returns. Index 1 is read as the hit. The
     ''' initial one-element array makes an import before any search exit without changes.
@@ -393,5 +394,29 @@ weiter:
         End If
     End Function
 
+
+    ''' <summary>As getArtikelViaResult(ISBN), marked as read from Umbreit; the catalogue answer holds no stock and no cover.</summary>
+    Public Function getArtikelViaResult(ByVal ISBN As String, MitBestandsAbfrage As Boolean, MitBild As Boolean) As clsBaseLiBraSArtikel
+        Dim result As clsBaseLiBraSArtikel = getArtikelViaResult(ISBN)
+        If result IsNot Nothing Then result.AbgerufenVon = clsBaseLiBraSArtikel.eAbgerufenVonType._Umbreit
+        Return result
+    End Function
+
+    ''' <summary>The Umbreit online availability query (OLA) is switched on in the settings.</summary>
+    Public Shared Function UmbreitLibrasOlaAktiv() As Boolean
+        Return Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("Umbreit_LibrasOlaAktiv", False)
+    End Function
+
+    ''' <summary>
+    ''' Asks Umbreit's OLA service for the availability of a title. The service (an outside server)
+    ''' is not part of this program and none is set up here: the answer is an error saying so.
+    ''' </summary>
+    Public Function StartWebOlaLiBraS(ISBN As String, Menge As Integer) As BaseUmbreitOlaResponse
+        Return New BaseUmbreitOlaResponse With {.isError = True, .Fehlertext = "Umbreit OLA: kein Dienst eingerichtet"}
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseDatabase()
+    End Sub
 
 End Class

@@ -933,4 +933,12 @@ Public Class clsVLBAPI
         Return ""
     End Function
 
+    ''' <summary>The catalogue's data for the ISBN as an article, or Nothing when it has none.</summary>
+    Public Function getArtikelViaISBN(ISBN As String, MitBild As Boolean) As clsBaseLiBraSArtikel
+        objCurArtikel = New clsBaseLiBraSArtikel With {.LibrasLieferantNr = LieferantNr}
+        If Not StartISBNSearch(ISBN) Then Return Nothing
+        GefundeneDatenÜbernehmen(MitBild)
+        Return objCurArtikel
+    End Function
+
 End Class

@@ -1,6 +1,6 @@
 Imports Quatero.Basis
 
-Module modString
+Public Module modString
 
     ''' <summary>
     ''' regexStr is a regular expression, so literal characters such as "." or "(" must be escaped.

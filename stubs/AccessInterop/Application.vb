@@ -5,7 +5,7 @@
 Namespace Global.Microsoft.Office.Interop.Access
 
     <System.Runtime.InteropServices.ProgId("Access.Application")>
-    Public Class Application
+    Partial Public Class Application
 
         ''' <summary>The macro calls received so far: name and arguments.</summary>
         Public ReadOnly Property RunCalls As New List(Of Object())
