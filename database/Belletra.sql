@@ -1665,3 +1665,180 @@ BEGIN
     SELECT ISNULL(SUM(Gesamt), 0) FROM KassenVorgänge WHERE KassenNr = @IN_KassenNr AND BelegNr = @IN_BelegNr
 END
 GO
+-- 020_BelleTraAdressen: the profiles of the address import (AdrImportProfil, AdrImport) and their fixed column positions.
+IF OBJECT_ID(N'AdrImportProfile') IS NULL
+CREATE TABLE [dbo].[AdrImportProfile] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [Profilname] NVARCHAR(100) NULL,
+    [Trennzeichen] NVARCHAR(10) NULL,
+    [Umschlusszeichen] NVARCHAR(10) NULL,
+    [ErsteZeileTitel] BIT NULL,
+    [SpaltenVonBisStelle] BIT NULL,
+    [Feld_NummerDefinition] NVARCHAR(255) NULL, [Feld_SuchnameDefinition] NVARCHAR(255) NULL, [Feld_AnredeDefinition] NVARCHAR(255) NULL,
+    [Feld_Name1Definition] NVARCHAR(255) NULL, [Feld_Name2Definition] NVARCHAR(255) NULL, [Feld_Name3Definition] NVARCHAR(255) NULL,
+    [Feld_StraßeDefinition] NVARCHAR(255) NULL, [Feld_LandDefinition] NVARCHAR(255) NULL, [Feld_PLZDefinition] NVARCHAR(255) NULL,
+    [Feld_OrtDefinition] NVARCHAR(255) NULL, [Feld_TelefonDefinition] NVARCHAR(255) NULL, [Feld_FaxDefinition] NVARCHAR(255) NULL,
+    [Feld_MobilDefinition] NVARCHAR(255) NULL, [Feld_EMailDefinition] NVARCHAR(255) NULL, [Feld_WebsiteDefinition] NVARCHAR(255) NULL,
+    [Feld_InterneBemerkungDefinition] NVARCHAR(255) NULL, [Feld_ExterneBemerkungDefinition] NVARCHAR(255) NULL,
+    [Feld_Untergruppe] INT NULL,
+    CONSTRAINT [PK_AdrImportProfile] PRIMARY KEY ([ID])
+);
+GO
+IF OBJECT_ID(N'AdrImportProfilStellen') IS NULL
+CREATE TABLE [dbo].[AdrImportProfilStellen] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [ProfilID] INT NOT NULL,
+    [FeldNummer] INT NOT NULL,
+    [VonStelle] INT NULL,
+    [BisStelle] INT NULL,
+    CONSTRAINT [PK_AdrImportProfilStellen] PRIMARY KEY ([ID])
+);
+GO
+-- 060_BelleTraArtikel: order lines handed on from the article screens (ArtikelBestellen) to the order entry, per ProgID.
+IF OBJECT_ID(N'Artikel_FilialBest_Weiterleitung') IS NULL
+CREATE TABLE [dbo].[Artikel_FilialBest_Weiterleitung] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [ProgID] NVARCHAR(100) NULL, [KundenNr] INT NULL, [Artikelident] INT NULL,
+    [Menge] FLOAT NULL, [Partie] FLOAT NULL, [MengeVerlag] FLOAT NULL, [LieferantNr] INT NULL,
+    [JetztBestellen] BIT NULL, [VerlagBest] BIT NULL, [Vormerken] BIT NULL, [Löschen] BIT NULL, [FilialBestellung] BIT NULL,
+    [Abholername] NVARCHAR(255) NULL, [UrLieferantNr] INT NULL,
+    [UrBest_VorgangNr] INT NULL, [UrBest_AnfrageNr] INT NULL, [UrBest_LfdNr] INT NULL,
+    [Adressat] INT NULL, [VersandArt] NVARCHAR(10) NULL, [UnserZeichen] NVARCHAR(255) NULL, [Bemerkung] NVARCHAR(MAX) NULL,
+    CONSTRAINT [PK_Artikel_FilialBest_Weiterleitung] PRIMARY KEY ([ID])
+);
+GO
+-- 040 Adresse.BonAusgabe (the cash desk's address check, 021 clsUIAdressDatenPrüfen): how a customer's receipt is handed out.
+ALTER TABLE [dbo].[Adressen] ADD [BonAusgabe] INT NULL;
+GO
+-- 060_BelleTraArtikel: the article panels of the tree (keywords, linked articles, season marks,
+-- purchase discount tiers) and the tree search of the article window (ArtikelConnect.DatenSucheBaum).
+IF OBJECT_ID(N'Artikel_Schlagworte') IS NULL
+CREATE TABLE [dbo].[Artikel_Schlagworte] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [Artikelident] INT NOT NULL,
+    [Schlagwort] NVARCHAR(255) NULL,
+    CONSTRAINT [PK_Artikel_Schlagworte] PRIMARY KEY ([ID])
+);
+GO
+IF OBJECT_ID(N'Artikel_Verknüpfung') IS NULL
+CREATE TABLE [dbo].[Artikel_Verknüpfung] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [Artikelident] INT NOT NULL,
+    [VerknüpftArtikelident] INT NOT NULL,
+    CONSTRAINT [PK_Artikel_Verknüpfung] PRIMARY KEY ([ID])
+);
+GO
+IF OBJECT_ID(N'Artikel_Saisonkennzeichen') IS NULL
+CREATE TABLE [dbo].[Artikel_Saisonkennzeichen] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [Artikelident] INT NOT NULL,
+    [Saisonkennzeichen] NVARCHAR(50) NULL,
+    [GültigVon] DATETIME NULL,
+    [GültigBis] DATETIME NULL,
+    CONSTRAINT [PK_Artikel_Saisonkennzeichen] PRIMARY KEY ([ID])
+);
+GO
+IF OBJECT_ID(N'Artikel_EKStaffelrabatte') IS NULL
+CREATE TABLE [dbo].[Artikel_EKStaffelrabatte] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [Artikelident] INT NOT NULL,
+    [LieferantNr] INT NULL,
+    [AbMenge] FLOAT NULL,
+    [Rabatt] FLOAT NULL,
+    CONSTRAINT [PK_Artikel_EKStaffelrabatte] PRIMARY KEY ([ID])
+);
+GO
+-- The articles whose number, ISBN (dashes ignored), own number, match code or title match the
+-- first term (a LIKE pattern; "%" for none) and whose title or author match the second and third;
+-- with the counts of their reservations, orders, further EANs, order numbers and keywords unless
+-- @OhneAnzahlDerVorgaenge.
+CREATE PROCEDURE ArtikelSucheBaum @SuchBegriff NVARCHAR(255), @SuchBegriff2 NVARCHAR(255), @SuchBegriff3 NVARCHAR(255), @SuchFelderOption INT, @OhneAnzahlDerVorgaenge BIT
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT x.*,
+        CAST(CASE WHEN x.AnzahlReservierungen > 0 THEN 1 ELSE 0 END AS BIT) AS ReservierungAktiv,
+        CAST(CASE WHEN x.AnzahlBestellungen > 0 THEN 1 ELSE 0 END AS BIT) AS BestellungAktiv,
+        CAST(0 AS BIT) AS KasseAktiv, CAST(0 AS BIT) AS RechnungAktiv, CAST(0 AS BIT) AS AbosAktiv, CAST(0 AS BIT) AS SchulbuchAktiv,
+        0 AS AnzahlKassenVorgänge, 0 AS AnzahlRechnungen, 0 AS AnzahlAbos, 0 AS AnzahlSchulbuch
+    FROM (SELECT a.Artikelident AS ArtikelIdent, a.Matchcode, a.ISBN,
+            CASE WHEN @OhneAnzahlDerVorgaenge = 1 THEN 0 ELSE (SELECT COUNT(*) FROM Artikel_KundenReservierung_Details r WHERE r.ArtikelIdent = a.Artikelident) END AS AnzahlReservierungen,
+            CASE WHEN @OhneAnzahlDerVorgaenge = 1 THEN 0 ELSE (SELECT COUNT(*) FROM Artikel_LieferantBestellungen_Details b WHERE b.Artikelident = a.Artikelident) END AS AnzahlBestellungen,
+            (SELECT COUNT(*) FROM Artikel_EAN e WHERE e.Artikelident = a.Artikelident) AS AnzahlEAN,
+            (SELECT COUNT(*) FROM [Artikel Einkauf] k WHERE k.Artikelident = a.Artikelident AND k.BestellNr IS NOT NULL) AS AnzahlBestellNr,
+            (SELECT COUNT(*) FROM Artikel_Schlagworte s WHERE s.Artikelident = a.Artikelident) AS AnzahlSchlagwort
+          FROM Artikel a
+          WHERE (a.Artikelnummer LIKE @SuchBegriff OR REPLACE(a.ISBN, '-', '') LIKE @SuchBegriff OR a.EigeneArtikelNummer LIKE @SuchBegriff
+                 OR (@SuchFelderOption = 0 AND (a.Matchcode LIKE @SuchBegriff OR a.Bezeichnung LIKE @SuchBegriff)))
+            AND (ISNULL(a.Bezeichnung, '') LIKE ISNULL(@SuchBegriff2, '%') OR ISNULL(a.Autor, '') LIKE ISNULL(@SuchBegriff2, '%'))
+            AND (ISNULL(a.Bezeichnung, '') LIKE ISNULL(@SuchBegriff3, '%') OR ISNULL(a.Autor, '') LIKE ISNULL(@SuchBegriff3, '%'))) x
+    ORDER BY x.Matchcode
+END
+GO
+-- 060_BelleTraArtikel: ArtikelKopieren (Artikel.Kopieren): a new article under the given number with the
+-- data of the copied one (not its stock and sales) and its supplier rows.
+CREATE PROCEDURE ArtikelKopieren @ArtikelToCopy_Ident INT, @ArtikelNummerNeu NVARCHAR(50)
+AS
+BEGIN
+    SET NOCOUNT ON
+    INSERT INTO Artikel ([Artikelnummer], [ArtikelArt], [ISBN], [EigeneArtikelNummer], [VerlagStammNr], [Warengruppe], [Matchcode], [Bezeichnung], [EK], [Letzter EK], [Austausch EK], [Aktiv], [Bestellen], [MWST], [MIN Bestand], [Max Bestand], [Opt Bestand], [VK], [Preisinfo], [Lieferzeit], [EinheitText], [VerpackEinh], [LetztEKDatum], [LetztVKDatum], [Autor], [Untertitel], [Verlag], [Auflage], [Reihe], [Einband], [Bemerkung], [BandNr], [TBA_Kürzel], [ErschJahr], [LagerFach], [Gewicht], [Höhe], [breite], [Tiefe], [Konto], [VK_Empfohlen], [EindeutigeZuweisung], [Lohn], [AE], [BauteilIdent], [BildNr], [WarGrIndex], [ISBN_Text], [EAN_Doppelt], [LastUpdate], [Seiten], [SeitenText], [Barsortiment], [VK_EUR], [VK_blockieren], [Artikel_blockieren], [Verleihartikel], [VerleihPreisGruppe], [Im_Verleih_Vorhanden], [SkontoFähig], [KatalogArtikelNummer], [Groesse], [Preisbindung], [Rabattierbar], [AlterPreis], [Warengruppe_Blockieren], [Matchcode_Blockieren], [Artikel_deaktiv], [WarengruppeGeliefert], [VerlagGeliefert], [Artikel_AutoBest], [AutoBestBestand], [Verlag_Org], [KasseAnz], [BratavanRegal], [BundleBlockieren], [PushArtikel], [VerlagzusammenschlussBezeichnung], [MindestBestellMenge], [AnzahlungsArtikel], [ListenEK], [isEbook], [ebookFormat], [Kommissionsware], [GLN_Lieferant], [Verlag_Blockieren], [UseRundungID])
+    SELECT @ArtikelNummerNeu, [ArtikelArt], [ISBN], [EigeneArtikelNummer], [VerlagStammNr], [Warengruppe], [Matchcode], [Bezeichnung], [EK], [Letzter EK], [Austausch EK], [Aktiv], [Bestellen], [MWST], [MIN Bestand], [Max Bestand], [Opt Bestand], [VK], [Preisinfo], [Lieferzeit], [EinheitText], [VerpackEinh], [LetztEKDatum], [LetztVKDatum], [Autor], [Untertitel], [Verlag], [Auflage], [Reihe], [Einband], [Bemerkung], [BandNr], [TBA_Kürzel], [ErschJahr], [LagerFach], [Gewicht], [Höhe], [breite], [Tiefe], [Konto], [VK_Empfohlen], [EindeutigeZuweisung], [Lohn], [AE], [BauteilIdent], [BildNr], [WarGrIndex], [ISBN_Text], [EAN_Doppelt], [LastUpdate], [Seiten], [SeitenText], [Barsortiment], [VK_EUR], [VK_blockieren], [Artikel_blockieren], [Verleihartikel], [VerleihPreisGruppe], [Im_Verleih_Vorhanden], [SkontoFähig], [KatalogArtikelNummer], [Groesse], [Preisbindung], [Rabattierbar], [AlterPreis], [Warengruppe_Blockieren], [Matchcode_Blockieren], [Artikel_deaktiv], [WarengruppeGeliefert], [VerlagGeliefert], [Artikel_AutoBest], [AutoBestBestand], [Verlag_Org], [KasseAnz], [BratavanRegal], [BundleBlockieren], [PushArtikel], [VerlagzusammenschlussBezeichnung], [MindestBestellMenge], [AnzahlungsArtikel], [ListenEK], [isEbook], [ebookFormat], [Kommissionsware], [GLN_Lieferant], [Verlag_Blockieren], [UseRundungID] FROM Artikel WHERE Artikelident = @ArtikelToCopy_Ident
+    INSERT INTO [Artikel Einkauf] ([Artikelident], [ARTGRP], [LieferantNr], [BestellNr], [EK], [Letzter EK], [MengeRabatt], [Skonto], [BankeinzugRabatt], [HerstellerNr Gruppe], [HerstellerNr], [Austausch EK], [TitelNr], [Meldeschlüssel], [LetzterEintrag], [MinBestellMenge], [RR_Datum], [RR_Menge], [Hauptlieferant], [Rabatt], [MitBestellNrBestellen], [LetztEKDatum], [VerpackMenge], [ListenEK], [VKBrutto])
+    SELECT (SELECT MAX(Artikelident) FROM Artikel WHERE Artikelnummer = @ArtikelNummerNeu), [ARTGRP], [LieferantNr], [BestellNr], [EK], [Letzter EK], [MengeRabatt], [Skonto], [BankeinzugRabatt], [HerstellerNr Gruppe], [HerstellerNr], [Austausch EK], [TitelNr], [Meldeschlüssel], [LetzterEintrag], [MinBestellMenge], [RR_Datum], [RR_Menge], [Hauptlieferant], [Rabatt], [MitBestellNrBestellen], [LetztEKDatum], [VerpackMenge], [ListenEK], [VKBrutto] FROM [Artikel Einkauf] WHERE Artikelident = @ArtikelToCopy_Ident
+END
+GO
+-- 020_BelleTraAdressen: the working times of an employee (AdrDetailsPersonalZeiten; printed by 030's clsPersonalzeiten)
+-- and the kinds of time its lists offer.
+IF OBJECT_ID(N'dbo.Adressen_Personal_Zeiten') IS NULL CREATE TABLE Adressen_Personal_Zeiten (
+    ID INT IDENTITY(1,1) PRIMARY KEY, AdrGruppe INT NOT NULL DEFAULT 0, AdrNummer INT NOT NULL DEFAULT 0,
+    BuchungsDatum DATETIME NULL, Zeitart INT NULL, Art INT NULL, Von DATETIME NULL, Bis DATETIME NULL,
+    Menge DECIMAL(18,2) NULL, Bemerkung NVARCHAR(255) NULL, [Geprüft] BIT NOT NULL DEFAULT 0, Uebergeben BIT NOT NULL DEFAULT 0)
+GO
+IF OBJECT_ID(N'dbo.Zeiterfassung_Art') IS NULL CREATE TABLE Zeiterfassung_Art (Art INT PRIMARY KEY, Bezeichnung NVARCHAR(100) NULL)
+GO
+IF OBJECT_ID(N'dbo.Zeiterfassung_ZeitArt') IS NULL CREATE TABLE Zeiterfassung_ZeitArt (Nummer INT PRIMARY KEY, Bezeichnung NVARCHAR(100) NULL)
+GO
+-- 060_BelleTraArtikel: the article batch (ArtikelStapel): the articles a computer has selected by
+-- the range filter (ArtikelConnect.DatenSucheStapel), with their Auswahl ticks.
+IF OBJECT_ID(N'ArtikelAuswahlStapel') IS NULL
+CREATE TABLE [dbo].[ArtikelAuswahlStapel] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [RechnerId] NVARCHAR(255) NOT NULL,
+    [Auswahl] BIT NULL, [Markiert] BIT NULL, [Artikelident] INT NOT NULL,
+    [EigeneArtikelNummer] NVARCHAR(50) NULL, [ArtikelNummer] NVARCHAR(50) NULL, [ISBN] NVARCHAR(50) NULL,
+    [Matchcode] NVARCHAR(255) NULL, [Bezeichnung] NVARCHAR(MAX) NULL, [EK] FLOAT NULL, [VK] FLOAT NULL, [MWST] NVARCHAR(5) NULL,
+    [Bestand] FLOAT NULL, [VerpackEinh] FLOAT NULL, [EinheitText] NVARCHAR(50) NULL, [Autor] NVARCHAR(255) NULL,
+    [Untertitel] NVARCHAR(MAX) NULL, [Verlag] NVARCHAR(255) NULL, [Auflage] NVARCHAR(50) NULL, [Reihe] NVARCHAR(255) NULL,
+    [Einband] NVARCHAR(50) NULL, [Bemerkung] NVARCHAR(MAX) NULL, [BandNr] NVARCHAR(50) NULL, [ErschJahr] NVARCHAR(50) NULL,
+    [Gewicht] FLOAT NULL, [ISBN_Text] NVARCHAR(50) NULL, [LastUpdate] DATETIME NULL, [Preisbindung] BIT NULL,
+    [Verlag_Org] NVARCHAR(255) NULL, [Artikel_deaktiv] BIT NULL,
+    [UserDef1] NVARCHAR(255) NULL, [UserDef2] NVARCHAR(255) NULL, [UserDef3] NVARCHAR(255) NULL, [UserDef4] NVARCHAR(255) NULL,
+    [UserDef5] NVARCHAR(255) NULL, [UserDef6] NVARCHAR(255) NULL, [UserDef7] NVARCHAR(255) NULL, [UserDef8] NVARCHAR(255) NULL,
+    [UserDef9] NVARCHAR(255) NULL, [UserDef10] NVARCHAR(255) NULL, [UserDef11] NVARCHAR(255) NULL, [UserDef12] NVARCHAR(255) NULL,
+    CONSTRAINT [PK_ArtikelAuswahlStapel] PRIMARY KEY ([ID])
+);
+GO
+-- Fills the batch of this computer with the articles inside the ranges ("%": open end; a "to" value
+-- compares the start of the field, so "M" to "M" takes every M); all start ticked. The extended
+-- filter's SQL parts are taken as parameters but not applied here.
+CREATE PROCEDURE ArtikelGetStapel @RechnerId NVARCHAR(255), @MatchcodeVon NVARCHAR(255), @MatchcodeBis NVARCHAR(255),
+    @BezeichnungVon NVARCHAR(255), @BezeichnungBis NVARCHAR(255), @VerlagVon NVARCHAR(255), @VerlagBis NVARCHAR(255),
+    @ISBNVon NVARCHAR(50), @ISBNBis NVARCHAR(50), @ErweitertFilterAktiv BIT = 0,
+    @SQLFelder NVARCHAR(MAX) = NULL, @SQLFelderSelect NVARCHAR(MAX) = NULL, @SQLSortierung NVARCHAR(MAX) = NULL
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM ArtikelAuswahlStapel WHERE RechnerId = @RechnerId
+    INSERT INTO ArtikelAuswahlStapel (RechnerId, Auswahl, Markiert, Artikelident, EigeneArtikelNummer, ArtikelNummer, ISBN, Matchcode, Bezeichnung,
+        EK, VK, MWST, Bestand, VerpackEinh, EinheitText, Autor, Untertitel, Verlag, Auflage, Reihe, Einband, Bemerkung, BandNr, ErschJahr,
+        Gewicht, ISBN_Text, LastUpdate, Preisbindung, Verlag_Org, Artikel_deaktiv)
+    SELECT @RechnerId, 1, 0, a.Artikelident, a.EigeneArtikelNummer, a.Artikelnummer, a.ISBN, a.Matchcode, a.Bezeichnung,
+        a.EK, a.VK, a.MWST, a.Bestand, a.VerpackEinh, a.EinheitText, a.Autor, a.Untertitel, a.Verlag, a.Auflage, a.Reihe, a.Einband, a.Bemerkung, a.BandNr, a.ErschJahr,
+        a.Gewicht, a.ISBN_Text, a.LastUpdate, a.Preisbindung, a.Verlag_Org, a.Artikel_deaktiv
+    FROM Artikel a
+    WHERE (@MatchcodeVon = '%' OR ISNULL(a.Matchcode, '') >= @MatchcodeVon) AND (@MatchcodeBis = '%' OR LEFT(ISNULL(a.Matchcode, ''), LEN(@MatchcodeBis)) <= @MatchcodeBis)
+      AND (@BezeichnungVon = '%' OR ISNULL(a.Bezeichnung, '') >= @BezeichnungVon) AND (@BezeichnungBis = '%' OR LEFT(ISNULL(a.Bezeichnung, ''), LEN(@BezeichnungBis)) <= @BezeichnungBis)
+      AND (@VerlagVon = '%' OR ISNULL(a.Verlag, '') >= @VerlagVon) AND (@VerlagBis = '%' OR LEFT(ISNULL(a.Verlag, ''), LEN(@VerlagBis)) <= @VerlagBis)
+      AND (@ISBNVon = '%' OR ISNULL(a.ISBN, '') >= @ISBNVon) AND (@ISBNBis = '%' OR LEFT(ISNULL(a.ISBN, ''), LEN(@ISBNBis)) <= @ISBNBis)
+END
+GO

@@ -5038,3 +5038,99 @@ GO
 CREATE VIEW AdressenTelefonview AS
 SELECT AdrGruppe, AdrNummer, ZeilenNr, Bezeichnung, Telefon, Typ FROM Telefon
 GO
+-- Stock (064_QuateroLager): one head row per article and store (LagerKopf_Satz), its movements
+-- (LagerBewegungs_Satz) and the booking log of a run (LagerProtokoll_Satz).
+IF OBJECT_ID(N'dbo.LagerKopf') IS NULL
+CREATE TABLE [dbo].[LagerKopf] (
+    [LagerArtikelIdent] INT NOT NULL PRIMARY KEY, [Lagernummer] INT NULL, [ArtikelIdent] INT NULL,
+    [BestellNr] VARCHAR(30) NULL, [HKZ] VARCHAR(4) NULL, [Lagerfach Nr] VARCHAR(50) NULL, [Mwst] FLOAT NULL,
+    [Min Bestand] FLOAT NULL, [Max Bestand] FLOAT NULL, [Opt Bestand] FLOAT NULL, [Verkauft] FLOAT NULL,
+    [Lagerbestand] FLOAT NULL, [Inventurbestand] FLOAT NULL, [Differenz Stk] FLOAT NULL, [Differenz DM] FLOAT NULL,
+    [DurchschnittEK] FLOAT NULL, [ABC] VARCHAR(10) NULL, [ABCProzent] FLOAT NULL, [AbgewertetAuf] FLOAT NULL,
+    [Gelöscht] BIT NOT NULL DEFAULT (0), [LöschDatum] DATETIME NULL)
+GO
+IF OBJECT_ID(N'dbo.LagerBewegungsDaten') IS NULL
+CREATE TABLE [dbo].[LagerBewegungsDaten] (
+    [PK] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Lagernummer] INT NULL, [LagerArtikelIdent] INT NULL,
+    [ArtikelIdent] INT NULL, [EK_PREIS] FLOAT NULL, [Eingangsdatum] DATETIME NULL, [Zugang] FLOAT NULL,
+    [Abgang] FLOAT NULL, [Gebucht] BIT NULL, [LieferscheinNr] VARCHAR(50) NULL, [Lieferanten] VARCHAR(50) NULL,
+    [LieferGrp] VARCHAR(50) NULL, [Kommission] VARCHAR(100) NULL, [Kostenstelle] VARCHAR(10) NULL,
+    [Retoure] BIT NULL DEFAULT (0), [Retoure_Kosten] FLOAT NULL, [MitarbeiterID] INT NULL)
+GO
+IF OBJECT_ID(N'dbo.Lager_BuchungsProtokoll') IS NULL
+CREATE TABLE [dbo].[Lager_BuchungsProtokoll] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Lager] INT NULL, [ArtikelIdent] INT NULL, [Menge] FLOAT NULL,
+    [LagerMenge] FLOAT NULL, [MinBestand] FLOAT NULL, [Beschreibung] VARCHAR(MAX) NULL, [ProgId] VARCHAR(50) NULL)
+GO
+-- Average purchase price of an article's receipts since the last inventory (Lager_Funktionen).
+CREATE PROCEDURE [dbo].[Lager_DurchEKBerechnen] @IN_HKZ VARCHAR(4), @IN_BestellNr VARCHAR(30), @IN_LetzteInventur DATETIME, @OUT_DurchEK FLOAT OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT @OUT_DurchEK = ISNULL(SUM(b.Zugang * b.EK_PREIS) / NULLIF(SUM(b.Zugang), 0), 0)
+    FROM LagerBewegungsDaten b INNER JOIN LagerKopf k ON b.LagerArtikelIdent = k.LagerArtikelIdent
+    WHERE k.HKZ = @IN_HKZ AND k.BestellNr = @IN_BestellNr AND b.Zugang > 0 AND b.Eingangsdatum >= @IN_LetzteInventur
+END
+GO
+
+-- The project orders' processing states (055 order search: its state list and the active states).
+IF OBJECT_ID(N'dbo.Auftrag_BearbeitungsStatus') IS NULL CREATE TABLE Auftrag_BearbeitungsStatus (
+    BearbeitungsStatus int NOT NULL PRIMARY KEY,
+    Bezeichnung nvarchar(50) NULL,
+    Aktiv bit NOT NULL DEFAULT 1
+)
+GO
+
+-- The orders whose prices a project order takes over, per workstation (024 AuftraegeFuerPreisuebernahmeFestlegen).
+IF OBJECT_ID(N'dbo.TmpAuftraege_Preisuebernahme') IS NULL CREATE TABLE TmpAuftraege_Preisuebernahme (
+    ProgID varchar(50) NOT NULL,
+    AuftragNr varchar(10) NOT NULL,
+    QuellAuftragNr varchar(10) NOT NULL,
+    PRIMARY KEY (ProgID, AuftragNr, QuellAuftragNr)
+)
+GO
+
+-- The time bookings of the employees (002 time recording: bookings, import, month closing).
+IF OBJECT_ID(N'dbo.ZF_Personal_Zeiten') IS NULL CREATE TABLE ZF_Personal_Zeiten (
+    SatzID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    AdrGruppe int NULL, AdrNummer int NULL, BuchungsDatum datetime NULL,
+    Art varchar(1) NULL, ProjektNr varchar(50) NULL, Von datetime NULL, Bis datetime NULL,
+    Pause float NULL, Menge float NULL, Multi float NULL, LohnkostenEinzel float NULL,
+    Kostenstelle varchar(50) NULL, Lohnart varchar(50) NULL, Bemerkung nvarchar(max) NULL, Erfasser nvarchar(50) NULL,
+    Krank bit NOT NULL DEFAULT 0, Urlaub bit NOT NULL DEFAULT 0, ZA bit NOT NULL DEFAULT 0,
+    Überstunden bit NOT NULL DEFAULT 0, ÜStdBezahlt bit NOT NULL DEFAULT 0, ÜKat int NOT NULL DEFAULT 0,
+    Tag float NULL, Typ int NULL, AusloeseID int NULL, ZeitErfSonderTypen int NULL, AZModell int NULL
+)
+GO
+
+-- The wage types of the time recording (002 ZeitErfImportKlasse maps them to cost centres).
+IF OBJECT_ID(N'dbo.ZF_Lohnarten') IS NULL CREATE TABLE ZF_Lohnarten (
+    Lohnartnummer int NOT NULL PRIMARY KEY,
+    Bezeichnung nvarchar(100) NULL,
+    FID_Kostenstelle varchar(50) NULL,
+    Zuschlag float NULL
+)
+GO
+
+-- The month closings per employee: what is left of leave and overtime, sick hours so far (002 Monatsabschluss).
+IF OBJECT_ID(N'dbo.ZeitErf_Monatsabschluß') IS NULL CREATE TABLE ZeitErf_Monatsabschluß (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    AdrNr int NOT NULL, AdrGrp int NOT NULL, Monat varchar(7) NOT NULL,
+    UrlaubRest float NULL, UrlaubRest_Tag float NULL, KrankBisher float NULL, KrankBisher_Tag float NULL, ÜStdRest float NULL
+)
+GO
+
+-- The members of a crew (002 crew bookings, 057 ZF_Kolonnen).
+IF OBJECT_ID(N'dbo.Kolonnen_Zusammenstellung') IS NULL CREATE TABLE Kolonnen_Zusammenstellung (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    FID_AdressNr int NULL, FID_AdressGrp int NULL, FID_KolonneID int NULL
+)
+GO
+-- Answers to dialogs that are kept for all workstations (EvrovanMsgBox, 035), keyed by the calling
+-- form and tag.
+IF OBJECT_ID(N'dbo.System_Dialog_Antworten') IS NULL
+CREATE TABLE [dbo].[System_Dialog_Antworten] (
+    [ID] INT NOT NULL PRIMARY KEY, [MeldungNichtMehrZeigen] BIT NULL, [DefaultAuswahl] INT NULL,
+    [ParentForm] NVARCHAR(100) NULL, [FormTag] NVARCHAR(100) NULL, [Meldungstext] NVARCHAR(MAX) NULL,
+    [JaText] NVARCHAR(100) NULL, [NeinText] NVARCHAR(100) NULL)
+GO

@@ -584,7 +584,7 @@ Partial Class ArtikelStapelBearbeiten
         Me.grdTabelle.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn61)
         Me.grdTabelle.EvrovanDGVEditColumns = Nothing
         Me.grdTabelle.EvrovanDGVRegistryKey = "ArtikelStapelverarbeitung_grdAuswahl"
-        Me.grdTabelle.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.ByRegistryOrXML
+        Me.grdTabelle.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdTabelle.EvrovanDGVStyle = True
         Me.grdTabelle.TabIndex = 13
         '
@@ -669,7 +669,7 @@ Partial Class ArtikelStapelBearbeiten
         Me.txtVergleichBis2.EvrovanDataBoundProzentBox = False
         Me.txtVergleichBis2.EvrovanFormatEnabled = False
         Me.txtVergleichBis2.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichBis2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EVROVAN_VALUE_STRING
+        Me.txtVergleichBis2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtVergleichBis2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichBis2.EvrovanOnFocusTextSelected = False
         Me.txtVergleichBis2.EvrovanProzentAusgabeAktivieren = False
@@ -688,7 +688,7 @@ Partial Class ArtikelStapelBearbeiten
         Me.txtVergleichVon2.EvrovanDataBoundProzentBox = False
         Me.txtVergleichVon2.EvrovanFormatEnabled = False
         Me.txtVergleichVon2.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichVon2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EVROVAN_VALUE_STRING
+        Me.txtVergleichVon2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtVergleichVon2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichVon2.EvrovanOnFocusTextSelected = False
         Me.txtVergleichVon2.EvrovanProzentAusgabeAktivieren = False
@@ -716,7 +716,7 @@ Partial Class ArtikelStapelBearbeiten
         Me.txtVergleichMit2.EvrovanDataBoundProzentBox = False
         Me.txtVergleichMit2.EvrovanFormatEnabled = False
         Me.txtVergleichMit2.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichMit2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EVROVAN_VALUE_STRING
+        Me.txtVergleichMit2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtVergleichMit2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichMit2.EvrovanOnFocusTextSelected = False
         Me.txtVergleichMit2.EvrovanProzentAusgabeAktivieren = False
@@ -762,7 +762,7 @@ Partial Class ArtikelStapelBearbeiten
         Me.txtVergleichBis1.EvrovanDataBoundProzentBox = False
         Me.txtVergleichBis1.EvrovanFormatEnabled = False
         Me.txtVergleichBis1.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichBis1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EVROVAN_VALUE_STRING
+        Me.txtVergleichBis1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtVergleichBis1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichBis1.EvrovanOnFocusTextSelected = False
         Me.txtVergleichBis1.EvrovanProzentAusgabeAktivieren = False
@@ -781,7 +781,7 @@ Partial Class ArtikelStapelBearbeiten
         Me.txtVergleichVon1.EvrovanDataBoundProzentBox = False
         Me.txtVergleichVon1.EvrovanFormatEnabled = False
         Me.txtVergleichVon1.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichVon1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EVROVAN_VALUE_STRING
+        Me.txtVergleichVon1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtVergleichVon1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichVon1.EvrovanOnFocusTextSelected = False
         Me.txtVergleichVon1.EvrovanProzentAusgabeAktivieren = False
@@ -827,7 +827,7 @@ Partial Class ArtikelStapelBearbeiten
         Me.btnAnzeigen.Location = New System.Drawing.Point(575, 48)
         Me.btnAnzeigen.Name = "btnAnzeigen"
         Me.btnAnzeigen.Size = New System.Drawing.Size(96, 47)
-        Me.btnAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAnzeigen.EvrovanClickOnEnter = False
         Me.btnAnzeigen.EvrovanImageKey = "Zuweisen"
         Me.btnAnzeigen.TabIndex = 3
@@ -852,7 +852,7 @@ Partial Class ArtikelStapelBearbeiten
         Me.txtVergleichMit1.EvrovanDataBoundProzentBox = False
         Me.txtVergleichMit1.EvrovanFormatEnabled = False
         Me.txtVergleichMit1.EvrovanFormatString = "#,##0.00"
-        Me.txtVergleichMit1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EVROVAN_VALUE_STRING
+        Me.txtVergleichMit1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtVergleichMit1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVergleichMit1.EvrovanOnFocusTextSelected = False
         Me.txtVergleichMit1.EvrovanProzentAusgabeAktivieren = False

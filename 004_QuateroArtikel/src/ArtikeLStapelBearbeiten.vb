@@ -373,7 +373,7 @@ Public Class ArtikelStapelBearbeiten
                 strVergleich = strVergleich + "=" + strMarkiert
             Else
                 Select Case cmbVergleich.SelectedValue
-                    Case ArtikelEingrenzFilterVergleichOption.Wie
+                    Case ArtikelEingrenzFilterVergleichOption.Beinhaltet
                         strVergleich = strVergleich + " Like " +
                             GetFeldWertFürVergleich(Me.grpSelektion.Controls("txtVergleichMit" + strControlIndex).Text, cmbFeldName, True, True)
                     Case ArtikelEingrenzFilterVergleichOption.Gleich
@@ -557,12 +557,12 @@ Public Class ArtikelStapelBearbeiten
     ''' </summary>
     Public Function Speichern(Meldung As Boolean) As EvrovanMsgBoxResult
 
-        If m_SqlReTabelle Is Nothing Then Return EvrovanMsgBoxResult.No
+        If m_SqlReTabelle Is Nothing Then Return EvrovanMsgBoxResult.EvrovanNo
 
         If Me.Edited Then
             If Meldung Then
-                Dim result As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Änderungen an Tabelle Artikel speichern?", EvrovanMsgBoxStyle.YesNo, "Speichern", "Nicht speichern", "Frage")
-                If Not result = EvrovanMsgBoxResult.Yes Then Return result
+                Dim result As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Änderungen an Tabelle Artikel speichern?", EvrovanMsgBoxStyle.ButtonYesNo, "Speichern", "Nicht speichern", "Frage")
+                If Not result = EvrovanMsgBoxResult.EvrovanYes Then Return result
             End If
             ' The grid's EndEdit pushes the open cell into the row, and bsData.EndEdit then
             ' commits the row to the DataTable. Without both, the last typed value would not be
@@ -575,7 +575,7 @@ Public Class ArtikelStapelBearbeiten
             Me.Edited = False
         End If
 
-        Return EvrovanMsgBoxResult.Yes
+        Return EvrovanMsgBoxResult.EvrovanYes
 
     End Function
 
@@ -598,15 +598,15 @@ Public Class ArtikelStapelBearbeiten
 
             ' EK Multi wird geändert - als Referenz gilt VK = Brutto aus EK/EkMulti
             If PreisArtErmitteln(grid("Werks", e.RowIndex).Value, grid("Netto", e.RowIndex).Value,
-                                 grid("Brutto", e.RowIndex).Value) = ArtikelPreisarten.EkLöschen Then
+                                 grid("Brutto", e.RowIndex).Value) = ArtikelPreisarten.Werks Then
                 ' EK löschen, Anpassung Netto bei EK löschen ist korrekt
                 grid("EkMulti", e.RowIndex).Value = 1
             ElseIf PreisArtErmitteln(grid("Werks", e.RowIndex).Value, grid("Netto", e.RowIndex).Value,
-                                 grid("Brutto", e.RowIndex).Value) = ArtikelPreisarten.EkAtwNetto Then
+                                 grid("Brutto", e.RowIndex).Value) = ArtikelPreisarten.Netto Then
                 ' EK-Werk mit Netto => Anpassung EK-Multi missachtet Werk=EK, Antw=nein
                 grid("EkMulti", e.RowIndex).Value = 1
             ElseIf PreisArtErmitteln(grid("Werks", e.RowIndex).Value, grid("Netto", e.RowIndex).Value,
-                                 grid("Brutto", e.RowIndex).Value) = ArtikelPreisarten.EkAtwBrutto Then
+                                 grid("Brutto", e.RowIndex).Value) = ArtikelPreisarten.Brutto Then
                 ' EK-Werk mit Brutto => Anpassung EK-Multi ergibt neuen EK wenn Antw=ja
                 grid("Ek", e.RowIndex).Value = UtilDouble.NZ(grid("EkMulti", e.RowIndex).Value, 0) *
                     UtilDouble.NZ(grid("Brutto", e.RowIndex).Value, 0)
@@ -614,15 +614,15 @@ Public Class ArtikelStapelBearbeiten
         Else
             ' Brutto wird angepasst - als Referenz gilt VK = Brutto aus EK/EkMulti
             If PreisArtErmitteln(grid("Werks", e.RowIndex).Value, grid("Netto", e.RowIndex).Value,
-                                 grid("Brutto", e.RowIndex).Value) = ArtikelPreisarten.EkLöschen Then
+                                 grid("Brutto", e.RowIndex).Value) = ArtikelPreisarten.Werks Then
                 ' EK gelöscht => Änderung Netto zeigt auf EK löschen
                 grid("EkMulti", e.RowIndex).Value = 1
             ElseIf PreisArtErmitteln(grid("Werks", e.RowIndex).Value, grid("Netto", e.RowIndex).Value,
-                                 grid("Brutto", e.RowIndex).Value) = ArtikelPreisarten.EkAtwNetto Then
+                                 grid("Brutto", e.RowIndex).Value) = ArtikelPreisarten.Netto Then
                 ' EK-Werk mit Netto => AnpassungBrutto missachtet Werk=EK, Antw=nein
                 grid("EkMulti", e.RowIndex).Value = 1
             ElseIf PreisArtErmitteln(grid("Werks", e.RowIndex).Value, grid("Netto", e.RowIndex).Value,
-                                 grid("Brutto", e.RowIndex).Value) = ArtikelPreisarten.EkAtwBrutto Then
+                                 grid("Brutto", e.RowIndex).Value) = ArtikelPreisarten.Brutto Then
                 ' EK-Werk mit Brutto eingegeben
                 grid("Brutto", e.RowIndex).Value = UtilDouble.NZ(grid("Brutto", e.RowIndex).Value, 0) /
                     UtilDouble.NZ(grid("EkMulti", e.RowIndex).Value, 0)
@@ -660,13 +660,13 @@ Public Class ArtikelStapelBearbeiten
 
             target = UtilDouble.NZ(UtilDouble.NZ(ekUpdate, 0) / UtilDouble.NZ(grid("EkMulti", e.RowIndex).Value, 0))
             If PreisArtErmitteln(grid("Werks", e.RowIndex).Value, grid("Netto", e.RowIndex).Value,
-                                 grid("Brutto", e.RowIndex).Value) = ArtikelPreisarten.EkLöschen Then
+                                 grid("Brutto", e.RowIndex).Value) = ArtikelPreisarten.Werks Then
                 grid("Werks", e.RowIndex).Value = target
             ElseIf PreisArtErmitteln(grid("Werks", e.RowIndex).Value, grid("Netto", e.RowIndex).Value,
-                                 grid("Brutto", e.RowIndex).Value) = ArtikelPreisarten.EkAtwNetto Then
+                                 grid("Brutto", e.RowIndex).Value) = ArtikelPreisarten.Netto Then
                 grid("Netto", e.RowIndex).Value = target
             ElseIf PreisArtErmitteln(grid("Werks", e.RowIndex).Value, grid("Netto", e.RowIndex).Value,
-                                 grid("Brutto", e.RowIndex).Value) = ArtikelPreisarten.EkAtwBrutto Then
+                                 grid("Brutto", e.RowIndex).Value) = ArtikelPreisarten.Brutto Then
                 ' With VkListeFest the Brutto is kept and the multi is recomputed instead.
                 If Not UtilBool.NZ(grid("VkListeFest", e.RowIndex).Value) Then
                     grid("Brutto", e.RowIndex).Value = target

@@ -32,7 +32,7 @@ Partial Public Class ArtikelMain
         Me.EK_Kupfer.EvrovanDataBoundProzentBox = False
         Me.EK_Kupfer.EvrovanFormatEnabled = True
         Me.EK_Kupfer.EvrovanFormatString = "#,##0.00"
-        Me.EK_Kupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.EK_Kupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.EK_Kupfer.EvrovanOnFocusCursorOnTextEnd = False
         Me.EK_Kupfer.EvrovanOnFocusTextSelected = False
         Me.EK_Kupfer.EvrovanProzentAusgabeAktivieren = False
@@ -55,7 +55,7 @@ Partial Public Class ArtikelMain
         Me.KupferZuschlag_100.EvrovanDataBoundProzentBox = False
         Me.KupferZuschlag_100.EvrovanFormatEnabled = True
         Me.KupferZuschlag_100.EvrovanFormatString = "#,##0.00"
-        Me.KupferZuschlag_100.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.KupferZuschlag_100.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.KupferZuschlag_100.EvrovanOnFocusCursorOnTextEnd = False
         Me.KupferZuschlag_100.EvrovanOnFocusTextSelected = False
         Me.KupferZuschlag_100.EvrovanProzentAusgabeAktivieren = False
@@ -77,7 +77,7 @@ Partial Public Class ArtikelMain
         Me.CU_Gewicht.EvrovanDataBoundProzentBox = False
         Me.CU_Gewicht.EvrovanFormatEnabled = True
         Me.CU_Gewicht.EvrovanFormatString = "#,##0.00"
-        Me.CU_Gewicht.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.CU_Gewicht.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.CU_Gewicht.EvrovanOnFocusCursorOnTextEnd = False
         Me.CU_Gewicht.EvrovanOnFocusTextSelected = False
         Me.CU_Gewicht.EvrovanProzentAusgabeAktivieren = False
@@ -100,7 +100,7 @@ Partial Public Class ArtikelMain
         Me.KupferZuschlag.EvrovanDataBoundProzentBox = False
         Me.KupferZuschlag.EvrovanFormatEnabled = True
         Me.KupferZuschlag.EvrovanFormatString = "#,##0.00"
-        Me.KupferZuschlag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.KupferZuschlag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.KupferZuschlag.EvrovanOnFocusCursorOnTextEnd = False
         Me.KupferZuschlag.EvrovanOnFocusTextSelected = False
         Me.KupferZuschlag.EvrovanProzentAusgabeAktivieren = False
@@ -122,7 +122,7 @@ Partial Public Class ArtikelMain
         Me.CU_Kz.EvrovanDataBoundProzentBox = False
         Me.CU_Kz.EvrovanFormatEnabled = True
         Me.CU_Kz.EvrovanFormatString = "#,##0.00"
-        Me.CU_Kz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.CU_Kz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.CU_Kz.EvrovanOnFocusCursorOnTextEnd = False
         Me.CU_Kz.EvrovanOnFocusTextSelected = False
         Me.CU_Kz.EvrovanProzentAusgabeAktivieren = False
@@ -145,7 +145,7 @@ Partial Public Class ArtikelMain
         Me.EffKupfer.EvrovanDataBoundProzentBox = False
         Me.EffKupfer.EvrovanFormatEnabled = True
         Me.EffKupfer.EvrovanFormatString = "#,##0.00"
-        Me.EffKupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.EffKupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.EffKupfer.EvrovanOnFocusCursorOnTextEnd = False
         Me.EffKupfer.EvrovanOnFocusTextSelected = False
         Me.EffKupfer.EvrovanProzentAusgabeAktivieren = False
@@ -167,7 +167,7 @@ Partial Public Class ArtikelMain
         Me.AktKupfer.EvrovanDataBoundProzentBox = False
         Me.AktKupfer.EvrovanFormatEnabled = True
         Me.AktKupfer.EvrovanFormatString = "#,##0.00"
-        Me.AktKupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.AktKupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.AktKupfer.EvrovanOnFocusCursorOnTextEnd = False
         Me.AktKupfer.EvrovanOnFocusTextSelected = False
         Me.AktKupfer.EvrovanProzentAusgabeAktivieren = False
@@ -227,7 +227,7 @@ Partial Public Class ArtikelMain
         Me.grdPreisGruppen.EvrovanDGVColsNotInvisible = Nothing
         Me.grdPreisGruppen.EvrovanDGVEditColumns = Nothing
         Me.grdPreisGruppen.EvrovanDGVRegistryKey = ""
-        Me.grdPreisGruppen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.[Nothing]
+        Me.grdPreisGruppen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdPreisGruppen.TabIndex = 900
         Me.grdPreisGruppen.TabStop = False
         Me.tabStatistik.Controls.Add(Me.sfhStatistik)
@@ -308,7 +308,7 @@ Partial Public Class ArtikelMain
         Me.RevNummer_Info.EvrovanDataBoundProzentBox = False
         Me.RevNummer_Info.EvrovanFormatEnabled = False
         Me.RevNummer_Info.EvrovanFormatString = "#,##0.00"
-        Me.RevNummer_Info.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.RevNummer_Info.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.RevNummer_Info.EvrovanOnFocusCursorOnTextEnd = False
         Me.RevNummer_Info.EvrovanOnFocusTextSelected = False
         Me.RevNummer_Info.EvrovanProzentAusgabeAktivieren = False
@@ -325,7 +325,7 @@ Partial Public Class ArtikelMain
         Me.LetzterEK.EvrovanDataBoundProzentBox = False
         Me.LetzterEK.EvrovanFormatEnabled = False
         Me.LetzterEK.EvrovanFormatString = "#,##0.00"
-        Me.LetzterEK.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.LetzterEK.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.LetzterEK.EvrovanOnFocusCursorOnTextEnd = False
         Me.LetzterEK.EvrovanOnFocusTextSelected = False
         Me.LetzterEK.EvrovanProzentAusgabeAktivieren = False
@@ -346,7 +346,7 @@ Partial Public Class ArtikelMain
         Me.LetztEkDatum.EvrovanDataBoundProzentBox = False
         Me.LetztEkDatum.EvrovanFormatEnabled = False
         Me.LetztEkDatum.EvrovanFormatString = "#,##0.00"
-        Me.LetztEkDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.LetztEkDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.LetztEkDatum.EvrovanOnFocusCursorOnTextEnd = False
         Me.LetztEkDatum.EvrovanOnFocusTextSelected = False
         Me.LetztEkDatum.EvrovanProzentAusgabeAktivieren = False
@@ -396,7 +396,7 @@ Partial Public Class ArtikelMain
         Me.KostenArt.EvrovanDataBoundProzentBox = False
         Me.KostenArt.EvrovanFormatEnabled = False
         Me.KostenArt.EvrovanFormatString = "#,##0.00"
-        Me.KostenArt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.KostenArt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.KostenArt.EvrovanOnFocusCursorOnTextEnd = False
         Me.KostenArt.EvrovanOnFocusTextSelected = False
         Me.KostenArt.EvrovanProzentAusgabeAktivieren = False
@@ -431,7 +431,7 @@ Partial Public Class ArtikelMain
         Me.VerpackungsMenge.EvrovanDataBoundProzentBox = False
         Me.VerpackungsMenge.EvrovanFormatEnabled = False
         Me.VerpackungsMenge.EvrovanFormatString = "#,##0.00"
-        Me.VerpackungsMenge.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.VerpackungsMenge.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.VerpackungsMenge.EvrovanOnFocusCursorOnTextEnd = False
         Me.VerpackungsMenge.EvrovanOnFocusTextSelected = False
         Me.VerpackungsMenge.EvrovanProzentAusgabeAktivieren = False
@@ -471,7 +471,7 @@ Partial Public Class ArtikelMain
         Me.AlternativeArtikelNr.EvrovanDataBoundProzentBox = False
         Me.AlternativeArtikelNr.EvrovanFormatEnabled = False
         Me.AlternativeArtikelNr.EvrovanFormatString = "#,##0.00"
-        Me.AlternativeArtikelNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.AlternativeArtikelNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.AlternativeArtikelNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.AlternativeArtikelNr.EvrovanOnFocusTextSelected = False
         Me.AlternativeArtikelNr.EvrovanProzentAusgabeAktivieren = False
@@ -493,7 +493,7 @@ Partial Public Class ArtikelMain
         Me.HerstellerNr.EvrovanDataBoundProzentBox = False
         Me.HerstellerNr.EvrovanFormatEnabled = False
         Me.HerstellerNr.EvrovanFormatString = "#,##0.00"
-        Me.HerstellerNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.HerstellerNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.HerstellerNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.HerstellerNr.EvrovanOnFocusTextSelected = False
         Me.HerstellerNr.EvrovanProzentAusgabeAktivieren = False
@@ -515,7 +515,7 @@ Partial Public Class ArtikelMain
         Me.EuroArtikelNr.EvrovanDataBoundProzentBox = False
         Me.EuroArtikelNr.EvrovanFormatEnabled = False
         Me.EuroArtikelNr.EvrovanFormatString = "#,##0.00"
-        Me.EuroArtikelNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.EuroArtikelNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.EuroArtikelNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.EuroArtikelNr.EvrovanOnFocusTextSelected = False
         Me.EuroArtikelNr.EvrovanProzentAusgabeAktivieren = False
@@ -537,7 +537,7 @@ Partial Public Class ArtikelMain
         Me.AnbindungsNr.EvrovanDataBoundProzentBox = False
         Me.AnbindungsNr.EvrovanFormatEnabled = False
         Me.AnbindungsNr.EvrovanFormatString = "#,##0.00"
-        Me.AnbindungsNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.AnbindungsNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.AnbindungsNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.AnbindungsNr.EvrovanOnFocusTextSelected = False
         Me.AnbindungsNr.EvrovanProzentAusgabeAktivieren = False
@@ -559,7 +559,7 @@ Partial Public Class ArtikelMain
         Me.RevKürzel.EvrovanDataBoundProzentBox = False
         Me.RevKürzel.EvrovanFormatEnabled = False
         Me.RevKürzel.EvrovanFormatString = "#,##0.00"
-        Me.RevKürzel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.RevKürzel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.RevKürzel.EvrovanOnFocusCursorOnTextEnd = False
         Me.RevKürzel.EvrovanOnFocusTextSelected = False
         Me.RevKürzel.EvrovanProzentAusgabeAktivieren = False
@@ -581,7 +581,7 @@ Partial Public Class ArtikelMain
         Me.KatalogSeite.EvrovanDataBoundProzentBox = False
         Me.KatalogSeite.EvrovanFormatEnabled = False
         Me.KatalogSeite.EvrovanFormatString = "#,##0.00"
-        Me.KatalogSeite.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.KatalogSeite.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.KatalogSeite.EvrovanOnFocusCursorOnTextEnd = False
         Me.KatalogSeite.EvrovanOnFocusTextSelected = False
         Me.KatalogSeite.EvrovanProzentAusgabeAktivieren = False
@@ -691,7 +691,7 @@ Partial Public Class ArtikelMain
         Me.Para35Anteil_Euro.EvrovanDataBoundProzentBox = False
         Me.Para35Anteil_Euro.EvrovanFormatEnabled = True
         Me.Para35Anteil_Euro.EvrovanFormatString = "#,##0.00"
-        Me.Para35Anteil_Euro.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.Para35Anteil_Euro.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.Para35Anteil_Euro.EvrovanOnFocusCursorOnTextEnd = False
         Me.Para35Anteil_Euro.EvrovanOnFocusTextSelected = False
         Me.Para35Anteil_Euro.EvrovanProzentAusgabeAktivieren = False
@@ -707,7 +707,7 @@ Partial Public Class ArtikelMain
         Me.Para35Anteil.EvrovanDataBoundProzentBox = False
         Me.Para35Anteil.EvrovanFormatEnabled = True
         Me.Para35Anteil.EvrovanFormatString = "#,##0.0000"
-        Me.Para35Anteil.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.Para35Anteil.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.Para35Anteil.EvrovanOnFocusCursorOnTextEnd = False
         Me.Para35Anteil.EvrovanOnFocusTextSelected = False
         Me.Para35Anteil.EvrovanProzentAusgabeAktivieren = True
@@ -729,7 +729,7 @@ Partial Public Class ArtikelMain
         Me.LetzterEKMulti.EvrovanDataBoundProzentBox = False
         Me.LetzterEKMulti.EvrovanFormatEnabled = False
         Me.LetzterEKMulti.EvrovanFormatString = "#,##0.00"
-        Me.LetzterEKMulti.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.LetzterEKMulti.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.LetzterEKMulti.EvrovanOnFocusCursorOnTextEnd = False
         Me.LetzterEKMulti.EvrovanOnFocusTextSelected = False
         Me.LetzterEKMulti.EvrovanProzentAusgabeAktivieren = False
@@ -745,7 +745,7 @@ Partial Public Class ArtikelMain
         Me.LetzterWerks.EvrovanDataBoundProzentBox = False
         Me.LetzterWerks.EvrovanFormatEnabled = True
         Me.LetzterWerks.EvrovanFormatString = "#,##0.00"
-        Me.LetzterWerks.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.LetzterWerks.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.LetzterWerks.EvrovanOnFocusCursorOnTextEnd = False
         Me.LetzterWerks.EvrovanOnFocusTextSelected = False
         Me.LetzterWerks.EvrovanProzentAusgabeAktivieren = False
@@ -761,7 +761,7 @@ Partial Public Class ArtikelMain
         Me.LetzterNetto.EvrovanDataBoundProzentBox = False
         Me.LetzterNetto.EvrovanFormatEnabled = True
         Me.LetzterNetto.EvrovanFormatString = "#,##0.00"
-        Me.LetzterNetto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.LetzterNetto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.LetzterNetto.EvrovanOnFocusCursorOnTextEnd = False
         Me.LetzterNetto.EvrovanOnFocusTextSelected = False
         Me.LetzterNetto.EvrovanProzentAusgabeAktivieren = False
@@ -777,7 +777,7 @@ Partial Public Class ArtikelMain
         Me.LetzterBrutto.EvrovanDataBoundProzentBox = False
         Me.LetzterBrutto.EvrovanFormatEnabled = True
         Me.LetzterBrutto.EvrovanFormatString = "#,##0.00"
-        Me.LetzterBrutto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NichtBenötigt
+        Me.LetzterBrutto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.LetzterBrutto.EvrovanOnFocusCursorOnTextEnd = False
         Me.LetzterBrutto.EvrovanOnFocusTextSelected = False
         Me.LetzterBrutto.EvrovanProzentAusgabeAktivieren = False

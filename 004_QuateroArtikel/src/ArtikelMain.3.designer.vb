@@ -23,7 +23,7 @@ Partial Class ArtikelMain
         Me.Rab_ZuschlagGruppeAuftrag.EvrovanDataBoundProzentBox = False
         Me.Rab_ZuschlagGruppeAuftrag.EvrovanFormatEnabled = False
         Me.Rab_ZuschlagGruppeAuftrag.EvrovanFormatString = "#,##0.00"
-        Me.Rab_ZuschlagGruppeAuftrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.Rab_ZuschlagGruppeAuftrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Rab_ZuschlagGruppeAuftrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.Rab_ZuschlagGruppeAuftrag.EvrovanOnFocusTextSelected = False
         Me.Rab_ZuschlagGruppeAuftrag.EvrovanProzentAusgabeAktivieren = False
@@ -85,7 +85,7 @@ Partial Class ArtikelMain
         Me.Text3.EvrovanDataBoundProzentBox = False
         Me.Text3.EvrovanFormatEnabled = False
         Me.Text3.EvrovanFormatString = "#,##0.00"
-        Me.Text3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.Text3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Text3.EvrovanOnFocusCursorOnTextEnd = False
         Me.Text3.EvrovanOnFocusTextSelected = False
         Me.Text3.EvrovanProzentAusgabeAktivieren = False
@@ -104,7 +104,7 @@ Partial Class ArtikelMain
         Me.Text2.EvrovanDataBoundProzentBox = False
         Me.Text2.EvrovanFormatEnabled = False
         Me.Text2.EvrovanFormatString = "#,##0.00"
-        Me.Text2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.Text2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Text2.EvrovanOnFocusCursorOnTextEnd = False
         Me.Text2.EvrovanOnFocusTextSelected = False
         Me.Text2.EvrovanProzentAusgabeAktivieren = False
@@ -123,7 +123,7 @@ Partial Class ArtikelMain
         Me.Text1.EvrovanDataBoundProzentBox = False
         Me.Text1.EvrovanFormatEnabled = False
         Me.Text1.EvrovanFormatString = "#,##0.00"
-        Me.Text1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.Text1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Text1.EvrovanOnFocusCursorOnTextEnd = False
         Me.Text1.EvrovanOnFocusTextSelected = False
         Me.Text1.EvrovanProzentAusgabeAktivieren = False
@@ -142,7 +142,7 @@ Partial Class ArtikelMain
         Me.MatchCode.EvrovanDataBoundProzentBox = False
         Me.MatchCode.EvrovanFormatEnabled = False
         Me.MatchCode.EvrovanFormatString = "#,##0.00"
-        Me.MatchCode.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.MatchCode.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.MatchCode.EvrovanOnFocusCursorOnTextEnd = False
         Me.MatchCode.EvrovanOnFocusTextSelected = False
         Me.MatchCode.EvrovanProzentAusgabeAktivieren = False
@@ -161,7 +161,7 @@ Partial Class ArtikelMain
         Me.Artikelnummer.EvrovanDataBoundProzentBox = False
         Me.Artikelnummer.EvrovanFormatEnabled = False
         Me.Artikelnummer.EvrovanFormatString = "#,##0.00"
-        Me.Artikelnummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.Artikelnummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Artikelnummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.Artikelnummer.EvrovanOnFocusTextSelected = False
         Me.Artikelnummer.EvrovanProzentAusgabeAktivieren = False
@@ -189,7 +189,7 @@ Partial Class ArtikelMain
         Me.BestellNr.EvrovanDataBoundProzentBox = False
         Me.BestellNr.EvrovanFormatEnabled = False
         Me.BestellNr.EvrovanFormatString = "#,##0.00"
-        Me.BestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.BestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.BestellNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.BestellNr.EvrovanOnFocusTextSelected = False
         Me.BestellNr.EvrovanProzentAusgabeAktivieren = False
@@ -351,7 +351,7 @@ Partial Class ArtikelMain
         Me.grdBestellungen.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn98)
         Me.grdBestellungen.EvrovanDGVEditColumns = Nothing
         Me.grdBestellungen.EvrovanDGVRegistryKey = "Artikel_Main_Bestellungen"
-        Me.grdBestellungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.DisplayIndex
+        Me.grdBestellungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.grdBestellungen.EvrovanDGVStyle = True
         Me.grdBestellungen.TabIndex = 1600
         '
@@ -395,7 +395,7 @@ Partial Class ArtikelMain
         Me.Gewicht.EvrovanDataBoundProzentBox = False
         Me.Gewicht.EvrovanFormatEnabled = True
         Me.Gewicht.EvrovanFormatString = "#,##0.000"
-        Me.Gewicht.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.Gewicht.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Gewicht.EvrovanOnFocusCursorOnTextEnd = False
         Me.Gewicht.EvrovanOnFocusTextSelected = False
         Me.Gewicht.EvrovanProzentAusgabeAktivieren = False
@@ -415,7 +415,7 @@ Partial Class ArtikelMain
         Me.tbxeCIATss.EvrovanDataBoundProzentBox = False
         Me.tbxeCIATss.EvrovanFormatEnabled = False
         Me.tbxeCIATss.EvrovanFormatString = "#,##0.00"
-        Me.tbxeCIATss.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.tbxeCIATss.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxeCIATss.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxeCIATss.EvrovanOnFocusTextSelected = False
         Me.tbxeCIATss.EvrovanProzentAusgabeAktivieren = False
@@ -444,7 +444,7 @@ Partial Class ArtikelMain
         Me.tbxPraefUrsprung.EvrovanDataBoundProzentBox = False
         Me.tbxPraefUrsprung.EvrovanFormatEnabled = False
         Me.tbxPraefUrsprung.EvrovanFormatString = "#,##0.00"
-        Me.tbxPraefUrsprung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.tbxPraefUrsprung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxPraefUrsprung.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxPraefUrsprung.EvrovanOnFocusTextSelected = False
         Me.tbxPraefUrsprung.EvrovanProzentAusgabeAktivieren = False
@@ -473,7 +473,7 @@ Partial Class ArtikelMain
         Me.tbxHandelUrsprung.EvrovanDataBoundProzentBox = False
         Me.tbxHandelUrsprung.EvrovanFormatEnabled = False
         Me.tbxHandelUrsprung.EvrovanFormatString = "#,##0.00"
-        Me.tbxHandelUrsprung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.tbxHandelUrsprung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxHandelUrsprung.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxHandelUrsprung.EvrovanOnFocusTextSelected = False
         Me.tbxHandelUrsprung.EvrovanProzentAusgabeAktivieren = False
@@ -502,7 +502,7 @@ Partial Class ArtikelMain
         Me.ZollNummer.EvrovanDataBoundProzentBox = False
         Me.ZollNummer.EvrovanFormatEnabled = False
         Me.ZollNummer.EvrovanFormatString = "#,##0.00"
-        Me.ZollNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.ZollNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.ZollNummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.ZollNummer.EvrovanOnFocusTextSelected = False
         Me.ZollNummer.EvrovanProzentAusgabeAktivieren = False
@@ -550,7 +550,7 @@ Partial Class ArtikelMain
         Me.btnRohstoffLoeschen.Location = New System.Drawing.Point(40, 143)
         Me.btnRohstoffLoeschen.Name = "btnRohstoffLoeschen"
         Me.btnRohstoffLoeschen.Size = New System.Drawing.Size(26, 24)
-        Me.btnRohstoffLoeschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnRohstoffLoeschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnRohstoffLoeschen.EvrovanClickOnEnter = False
         Me.btnRohstoffLoeschen.EvrovanImageKey = "Minus"
         Me.btnRohstoffLoeschen.TabIndex = 1525
@@ -563,7 +563,7 @@ Partial Class ArtikelMain
         Me.btnRohstoffDazu.Location = New System.Drawing.Point(8, 143)
         Me.btnRohstoffDazu.Name = "btnRohstoffDazu"
         Me.btnRohstoffDazu.Size = New System.Drawing.Size(26, 24)
-        Me.btnRohstoffDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnRohstoffDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnRohstoffDazu.EvrovanClickOnEnter = False
         Me.btnRohstoffDazu.EvrovanImageKey = "Plus"
         Me.btnRohstoffDazu.TabIndex = 1524
@@ -619,7 +619,7 @@ Partial Class ArtikelMain
         Me.tbxRohstoffzuschlag_1.EvrovanDataBoundProzentBox = False
         Me.tbxRohstoffzuschlag_1.EvrovanFormatEnabled = True
         Me.tbxRohstoffzuschlag_1.EvrovanFormatString = "#,##0.0000"
-        Me.tbxRohstoffzuschlag_1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.tbxRohstoffzuschlag_1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxRohstoffzuschlag_1.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxRohstoffzuschlag_1.EvrovanOnFocusTextSelected = False
         Me.tbxRohstoffzuschlag_1.EvrovanProzentAusgabeAktivieren = False
@@ -639,7 +639,7 @@ Partial Class ArtikelMain
         Me.tbxRohstoffPlus1Prozent_1.EvrovanDataBoundProzentBox = False
         Me.tbxRohstoffPlus1Prozent_1.EvrovanFormatEnabled = True
         Me.tbxRohstoffPlus1Prozent_1.EvrovanFormatString = "#,##0.0000"
-        Me.tbxRohstoffPlus1Prozent_1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.tbxRohstoffPlus1Prozent_1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxRohstoffPlus1Prozent_1.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxRohstoffPlus1Prozent_1.EvrovanOnFocusTextSelected = False
         Me.tbxRohstoffPlus1Prozent_1.EvrovanProzentAusgabeAktivieren = False
@@ -677,7 +677,7 @@ Partial Class ArtikelMain
         Me.tbxRohstoffGesamt_1.EvrovanDataBoundProzentBox = False
         Me.tbxRohstoffGesamt_1.EvrovanFormatEnabled = True
         Me.tbxRohstoffGesamt_1.EvrovanFormatString = "#,##0.0000"
-        Me.tbxRohstoffGesamt_1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.tbxRohstoffGesamt_1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxRohstoffGesamt_1.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxRohstoffGesamt_1.EvrovanOnFocusTextSelected = False
         Me.tbxRohstoffGesamt_1.EvrovanProzentAusgabeAktivieren = False
@@ -706,7 +706,7 @@ Partial Class ArtikelMain
         Me.tbxRohstoffzuschlag_100.EvrovanDataBoundProzentBox = False
         Me.tbxRohstoffzuschlag_100.EvrovanFormatEnabled = True
         Me.tbxRohstoffzuschlag_100.EvrovanFormatString = "#,##0.00"
-        Me.tbxRohstoffzuschlag_100.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.tbxRohstoffzuschlag_100.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxRohstoffzuschlag_100.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxRohstoffzuschlag_100.EvrovanOnFocusTextSelected = False
         Me.tbxRohstoffzuschlag_100.EvrovanProzentAusgabeAktivieren = False
@@ -735,7 +735,7 @@ Partial Class ArtikelMain
         Me.tbxRohstoffPlus1Prozent_100.EvrovanDataBoundProzentBox = False
         Me.tbxRohstoffPlus1Prozent_100.EvrovanFormatEnabled = True
         Me.tbxRohstoffPlus1Prozent_100.EvrovanFormatString = "#,##0.00"
-        Me.tbxRohstoffPlus1Prozent_100.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.tbxRohstoffPlus1Prozent_100.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxRohstoffPlus1Prozent_100.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxRohstoffPlus1Prozent_100.EvrovanOnFocusTextSelected = False
         Me.tbxRohstoffPlus1Prozent_100.EvrovanProzentAusgabeAktivieren = False
@@ -764,7 +764,7 @@ Partial Class ArtikelMain
         Me.tbxRohstoffGesamt_100.EvrovanDataBoundProzentBox = False
         Me.tbxRohstoffGesamt_100.EvrovanFormatEnabled = True
         Me.tbxRohstoffGesamt_100.EvrovanFormatString = "#,##0.00"
-        Me.tbxRohstoffGesamt_100.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.tbxRohstoffGesamt_100.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxRohstoffGesamt_100.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxRohstoffGesamt_100.EvrovanOnFocusTextSelected = False
         Me.tbxRohstoffGesamt_100.EvrovanProzentAusgabeAktivieren = False
@@ -819,7 +819,7 @@ Partial Class ArtikelMain
         Me.tbxVkZuRegie_Ohne.EvrovanDataBoundProzentBox = False
         Me.tbxVkZuRegie_Ohne.EvrovanFormatEnabled = True
         Me.tbxVkZuRegie_Ohne.EvrovanFormatString = "#,##0.00"
-        Me.tbxVkZuRegie_Ohne.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.tbxVkZuRegie_Ohne.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxVkZuRegie_Ohne.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxVkZuRegie_Ohne.EvrovanOnFocusTextSelected = False
         Me.tbxVkZuRegie_Ohne.EvrovanProzentAusgabeAktivieren = False
@@ -839,7 +839,7 @@ Partial Class ArtikelMain
         Me.tbxVkZuAuf_Ohne.EvrovanDataBoundProzentBox = False
         Me.tbxVkZuAuf_Ohne.EvrovanFormatEnabled = True
         Me.tbxVkZuAuf_Ohne.EvrovanFormatString = "#,##0.00"
-        Me.tbxVkZuAuf_Ohne.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.tbxVkZuAuf_Ohne.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxVkZuAuf_Ohne.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxVkZuAuf_Ohne.EvrovanOnFocusTextSelected = False
         Me.tbxVkZuAuf_Ohne.EvrovanProzentAusgabeAktivieren = False
@@ -859,7 +859,7 @@ Partial Class ArtikelMain
         Me.tbxVK_Rohstoff_Ohne_1.EvrovanDataBoundProzentBox = False
         Me.tbxVK_Rohstoff_Ohne_1.EvrovanFormatEnabled = True
         Me.tbxVK_Rohstoff_Ohne_1.EvrovanFormatString = "#,##0.00"
-        Me.tbxVK_Rohstoff_Ohne_1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.tbxVK_Rohstoff_Ohne_1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxVK_Rohstoff_Ohne_1.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxVK_Rohstoff_Ohne_1.EvrovanOnFocusTextSelected = False
         Me.tbxVK_Rohstoff_Ohne_1.EvrovanProzentAusgabeAktivieren = False
@@ -879,7 +879,7 @@ Partial Class ArtikelMain
         Me.tbxVK_Rohstoff_Ohne_100.EvrovanDataBoundProzentBox = False
         Me.tbxVK_Rohstoff_Ohne_100.EvrovanFormatEnabled = True
         Me.tbxVK_Rohstoff_Ohne_100.EvrovanFormatString = "#,##0.00"
-        Me.tbxVK_Rohstoff_Ohne_100.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.tbxVK_Rohstoff_Ohne_100.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxVK_Rohstoff_Ohne_100.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxVK_Rohstoff_Ohne_100.EvrovanOnFocusTextSelected = False
         Me.tbxVK_Rohstoff_Ohne_100.EvrovanProzentAusgabeAktivieren = False
@@ -899,7 +899,7 @@ Partial Class ArtikelMain
         Me.tbxEK_Rohstoff_Ohne.EvrovanDataBoundProzentBox = False
         Me.tbxEK_Rohstoff_Ohne.EvrovanFormatEnabled = True
         Me.tbxEK_Rohstoff_Ohne.EvrovanFormatString = "#,##0.00"
-        Me.tbxEK_Rohstoff_Ohne.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.tbxEK_Rohstoff_Ohne.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxEK_Rohstoff_Ohne.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxEK_Rohstoff_Ohne.EvrovanOnFocusTextSelected = False
         Me.tbxEK_Rohstoff_Ohne.EvrovanProzentAusgabeAktivieren = False
@@ -919,7 +919,7 @@ Partial Class ArtikelMain
         Me.tbxVkZuRegie_Mit.EvrovanDataBoundProzentBox = False
         Me.tbxVkZuRegie_Mit.EvrovanFormatEnabled = True
         Me.tbxVkZuRegie_Mit.EvrovanFormatString = "#,##0.00"
-        Me.tbxVkZuRegie_Mit.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.tbxVkZuRegie_Mit.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxVkZuRegie_Mit.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxVkZuRegie_Mit.EvrovanOnFocusTextSelected = False
         Me.tbxVkZuRegie_Mit.EvrovanProzentAusgabeAktivieren = False
@@ -948,7 +948,7 @@ Partial Class ArtikelMain
         Me.tbxVkZuAuf_Mit.EvrovanDataBoundProzentBox = False
         Me.tbxVkZuAuf_Mit.EvrovanFormatEnabled = True
         Me.tbxVkZuAuf_Mit.EvrovanFormatString = "#,##0.00"
-        Me.tbxVkZuAuf_Mit.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.tbxVkZuAuf_Mit.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxVkZuAuf_Mit.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxVkZuAuf_Mit.EvrovanOnFocusTextSelected = False
         Me.tbxVkZuAuf_Mit.EvrovanProzentAusgabeAktivieren = False
@@ -977,7 +977,7 @@ Partial Class ArtikelMain
         Me.tbxVK_Rohstoff_Mit_1.EvrovanDataBoundProzentBox = False
         Me.tbxVK_Rohstoff_Mit_1.EvrovanFormatEnabled = True
         Me.tbxVK_Rohstoff_Mit_1.EvrovanFormatString = "#,##0.00"
-        Me.tbxVK_Rohstoff_Mit_1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TypCurrency
+        Me.tbxVK_Rohstoff_Mit_1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxVK_Rohstoff_Mit_1.EvrovanOnFocusCursorOnTextEnd = False
     End Sub
 

@@ -35,7 +35,7 @@ Partial Public Class ArtikelMain
         Me.tbxVK_Rohstoff_Mit_100.EvrovanDataBoundProzentBox = False
         Me.tbxVK_Rohstoff_Mit_100.EvrovanFormatEnabled = True
         Me.tbxVK_Rohstoff_Mit_100.EvrovanFormatString = "#,##0.00"
-        Me.tbxVK_Rohstoff_Mit_100.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.WertDezimal2
+        Me.tbxVK_Rohstoff_Mit_100.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxVK_Rohstoff_Mit_100.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxVK_Rohstoff_Mit_100.EvrovanOnFocusTextSelected = False
         Me.tbxVK_Rohstoff_Mit_100.EvrovanProzentAusgabeAktivieren = False
@@ -58,7 +58,7 @@ Partial Public Class ArtikelMain
         Me.tbxEK_Rohstoff_Mit.EvrovanDataBoundProzentBox = False
         Me.tbxEK_Rohstoff_Mit.EvrovanFormatEnabled = True
         Me.tbxEK_Rohstoff_Mit.EvrovanFormatString = "#,##0.00"
-        Me.tbxEK_Rohstoff_Mit.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.WertDezimal2
+        Me.tbxEK_Rohstoff_Mit.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxEK_Rohstoff_Mit.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxEK_Rohstoff_Mit.EvrovanOnFocusTextSelected = False
         Me.tbxEK_Rohstoff_Mit.EvrovanProzentAusgabeAktivieren = False
@@ -122,7 +122,7 @@ Partial Public Class ArtikelMain
         Me.btnLieferantenIDAkt.Location = New System.Drawing.Point(541, 31)
         Me.btnLieferantenIDAkt.Name = "btnLieferantenIDAkt"
         Me.btnLieferantenIDAkt.Size = New System.Drawing.Size(26, 24)
-        Me.btnLieferantenIDAkt.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small20x20
+        Me.btnLieferantenIDAkt.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnLieferantenIDAkt.EvrovanClickOnEnter = False
         Me.btnLieferantenIDAkt.EvrovanImageKey = "Abgleich"
         Me.btnLieferantenIDAkt.TabIndex = 94
@@ -149,7 +149,7 @@ Partial Public Class ArtikelMain
         Me.tbxHeating_ProduktNummer.EvrovanDataBoundProzentBox = False
         Me.tbxHeating_ProduktNummer.EvrovanFormatEnabled = False
         Me.tbxHeating_ProduktNummer.EvrovanFormatString = "#,##0.00"
-        Me.tbxHeating_ProduktNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.WertDezimal2
+        Me.tbxHeating_ProduktNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxHeating_ProduktNummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxHeating_ProduktNummer.EvrovanOnFocusTextSelected = False
         Me.tbxHeating_ProduktNummer.EvrovanProzentAusgabeAktivieren = False
@@ -196,7 +196,7 @@ Partial Public Class ArtikelMain
         Me.Merkmale_DatenMinus.Location = New System.Drawing.Point(39, 600)
         Me.Merkmale_DatenMinus.Name = "Merkmale_DatenMinus"
         Me.Merkmale_DatenMinus.Size = New System.Drawing.Size(26, 24)
-        Me.Merkmale_DatenMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small20x20
+        Me.Merkmale_DatenMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.Merkmale_DatenMinus.EvrovanClickOnEnter = False
         Me.Merkmale_DatenMinus.EvrovanImageKey = "Minus"
         Me.Merkmale_DatenMinus.TabIndex = 25
@@ -206,7 +206,7 @@ Partial Public Class ArtikelMain
         Me.Merkmale_DatenPlus.Location = New System.Drawing.Point(9, 600)
         Me.Merkmale_DatenPlus.Name = "Merkmale_DatenPlus"
         Me.Merkmale_DatenPlus.Size = New System.Drawing.Size(26, 24)
-        Me.Merkmale_DatenPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small20x20
+        Me.Merkmale_DatenPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.Merkmale_DatenPlus.EvrovanClickOnEnter = False
         Me.Merkmale_DatenPlus.EvrovanImageKey = "Plus"
         Me.Merkmale_DatenPlus.TabIndex = 24
@@ -260,7 +260,7 @@ Partial Public Class ArtikelMain
         Me.grdMerkmale.EvrovanDGVEditColumns = Nothing
         Me.grdMerkmale.EvrovanDGVNoCellMoveInEditModeOnEnter = True
         Me.grdMerkmale.EvrovanDGVRegistryKey = "ArtikelFinder_Merkmale"
-        Me.grdMerkmale.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Invalid
+        Me.grdMerkmale.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdMerkmale.TabIndex = 15
         Me.colMerkmale_Bezeichnung.DataPropertyName = "KopfID"
         Me.colMerkmale_Bezeichnung.HeaderText = "Merkmal"
@@ -332,7 +332,7 @@ Partial Public Class ArtikelMain
         Me.EvrovanFormBackupTop = 14
         Me.EvrovanFormContorlsEnabledOption.ControlsEnabled = False
         Me.EvrovanFormControlsEnabledSetzen = True
-        Me.EvrovanFormModul = Quatero.Basis.FormsCore.EvrovanFormModul.Artikelstamm
+        Me.EvrovanFormModul = Quatero.Basis.FormsCore.EvrovanFormModul.Artikel
         Me.EvrovanFormTabWithEnterEnabled = True
         Me.Text = "Artikelstamm"
         Me.tabPreishistorie.ResumeLayout(False)

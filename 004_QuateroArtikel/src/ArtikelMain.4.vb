@@ -26,7 +26,7 @@ Partial Public Class ArtikelMain
 
         'Fragemeldung vor löschen
         If EvrovanMsgBox.Show("Möchten Sie den selktierten Rohstoff ... ",
-            EvrovanMsgBoxStyle.YesNo, "Löschen", "Abbrechen") <> EvrovanMsgBoxResult.Yes Then
+            EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Abbrechen") <> EvrovanMsgBoxResult.EvrovanYes Then
             Exit Sub
         End If
 
@@ -115,7 +115,7 @@ Partial Public Class ArtikelMain
             'Abbruch wenn keine MerkmalID gefunden
             If UtilInt.NumLeer(KopfID) Then
                 ' Reached when no header without an element for this product was found.
-                EvrovanMsgBox.Show("Bitte legen Sie zuerst in den neuen Vorgabwerten - Artikel - Merkmale an", EvrovanMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("Bitte legen Sie zuerst in den neuen Vorgabwerten - Artikel - Merkmale an", EvrovanMsgBoxStyle.ButtonOKOnly)
                 Exit Sub
             End If
 
@@ -143,8 +143,8 @@ Partial Public Class ArtikelMain
     End Sub
 
     Private Sub Merkmale_DatenMinus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If EvrovanMsgBox.Show("Merkmal löschen", EvrovanMsgBoxStyle.YesNo,
-"Löschen", "Abbrechen", "Löschen") <> EvrovanMsgBoxResult.Yes Then Exit Sub
+        If EvrovanMsgBox.Show("Merkmal löschen", EvrovanMsgBoxStyle.ButtonYesNo,
+"Löschen", "Abbrechen", "Löschen") <> EvrovanMsgBoxResult.EvrovanYes Then Exit Sub
         For Each Zeile In Me.grdMerkmale.SelectedRows
             Me.grdMerkmale.Rows.Remove(Zeile)
         Next

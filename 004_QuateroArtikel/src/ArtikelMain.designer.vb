@@ -415,7 +415,7 @@ Partial Class ArtikelMain
         Me.btnUnterArtRunter.Location = New System.Drawing.Point(136, 604)
         Me.btnUnterArtRunter.Name = "btnUnterArtRunter"
         Me.btnUnterArtRunter.Size = New System.Drawing.Size(26, 24)
-        Me.btnUnterArtRunter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnUnterArtRunter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnUnterArtRunter.EvrovanClickOnEnter = False
         Me.btnUnterArtRunter.EvrovanImageKey = "PfeilNachUnten"
         Me.btnUnterArtRunter.TabIndex = 1402
@@ -429,7 +429,7 @@ Partial Class ArtikelMain
         Me.btnUnterArtRauf.Location = New System.Drawing.Point(104, 605)
         Me.btnUnterArtRauf.Name = "btnUnterArtRauf"
         Me.btnUnterArtRauf.Size = New System.Drawing.Size(26, 24)
-        Me.btnUnterArtRauf.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnUnterArtRauf.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnUnterArtRauf.EvrovanClickOnEnter = False
         Me.btnUnterArtRauf.EvrovanImageKey = "PfeilNachOben"
         Me.btnUnterArtRauf.TabIndex = 1401
@@ -472,7 +472,7 @@ Partial Class ArtikelMain
         Me.grdUnterArtikel.EvrovanDGVColsNotInvisible = Nothing
         Me.grdUnterArtikel.EvrovanDGVEditColumns = Nothing
         Me.grdUnterArtikel.EvrovanDGVRegistryKey = ""
-        Me.grdUnterArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Breite
+        Me.grdUnterArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidth
         Me.grdUnterArtikel.TabIndex = 1400
         Me.grdUnterArtikel.TabStop = False
         '
@@ -527,7 +527,7 @@ Partial Class ArtikelMain
         Me.UnterMinus.Location = New System.Drawing.Point(40, 605)
         Me.UnterMinus.Name = "UnterMinus"
         Me.UnterMinus.Size = New System.Drawing.Size(26, 24)
-        Me.UnterMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.UnterMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.UnterMinus.EvrovanClickOnEnter = False
         Me.UnterMinus.EvrovanImageKey = "Minus"
         Me.UnterMinus.TabIndex = 22
@@ -541,7 +541,7 @@ Partial Class ArtikelMain
         Me.UnterPlus.Location = New System.Drawing.Point(8, 605)
         Me.UnterPlus.Name = "UnterPlus"
         Me.UnterPlus.Size = New System.Drawing.Size(26, 24)
-        Me.UnterPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.UnterPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.UnterPlus.EvrovanClickOnEnter = False
         Me.UnterPlus.EvrovanImageKey = "Plus"
         Me.UnterPlus.TabIndex = 21
@@ -631,7 +631,7 @@ Partial Class ArtikelMain
         Me.RevNummer.EvrovanDataBoundProzentBox = False
         Me.RevNummer.EvrovanFormatEnabled = False
         Me.RevNummer.EvrovanFormatString = "#,##0.00"
-        Me.RevNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NotDefined
+        Me.RevNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.RevNummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.RevNummer.EvrovanOnFocusTextSelected = False
         Me.RevNummer.EvrovanProzentAusgabeAktivieren = False
@@ -649,7 +649,7 @@ Partial Class ArtikelMain
         Me.RefMinus.Location = New System.Drawing.Point(35, 597)
         Me.RefMinus.Name = "RefMinus"
         Me.RefMinus.Size = New System.Drawing.Size(26, 24)
-        Me.RefMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.RefMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.RefMinus.EvrovanClickOnEnter = False
         Me.RefMinus.EvrovanImageKey = "Minus"
         Me.RefMinus.TabIndex = 24
@@ -663,7 +663,7 @@ Partial Class ArtikelMain
         Me.RefPlus.Location = New System.Drawing.Point(3, 597)
         Me.RefPlus.Name = "RefPlus"
         Me.RefPlus.Size = New System.Drawing.Size(26, 24)
-        Me.RefPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.RefPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.RefPlus.EvrovanClickOnEnter = False
         Me.RefPlus.EvrovanImageKey = "Plus"
         Me.RefPlus.TabIndex = 23
@@ -765,7 +765,7 @@ Partial Class ArtikelMain
         Me.ZuschlagVkKleinteile_Ohne_Kupfer.EvrovanDataBoundProzentBox = False
         Me.ZuschlagVkKleinteile_Ohne_Kupfer.EvrovanFormatEnabled = True
         Me.ZuschlagVkKleinteile_Ohne_Kupfer.EvrovanFormatString = "#,##0.00"
-        Me.ZuschlagVkKleinteile_Ohne_Kupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NotDefined
+        Me.ZuschlagVkKleinteile_Ohne_Kupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.ZuschlagVkKleinteile_Ohne_Kupfer.EvrovanOnFocusCursorOnTextEnd = False
         Me.ZuschlagVkKleinteile_Ohne_Kupfer.EvrovanOnFocusTextSelected = False
         Me.ZuschlagVkKleinteile_Ohne_Kupfer.EvrovanProzentAusgabeAktivieren = False
@@ -785,7 +785,7 @@ Partial Class ArtikelMain
         Me.ZuschlagVk_Ohne_Kupfer.EvrovanDataBoundProzentBox = False
         Me.ZuschlagVk_Ohne_Kupfer.EvrovanFormatEnabled = True
         Me.ZuschlagVk_Ohne_Kupfer.EvrovanFormatString = "#,##0.00"
-        Me.ZuschlagVk_Ohne_Kupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NotDefined
+        Me.ZuschlagVk_Ohne_Kupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.ZuschlagVk_Ohne_Kupfer.EvrovanOnFocusCursorOnTextEnd = False
         Me.ZuschlagVk_Ohne_Kupfer.EvrovanOnFocusTextSelected = False
         Me.ZuschlagVk_Ohne_Kupfer.EvrovanProzentAusgabeAktivieren = False
@@ -805,7 +805,7 @@ Partial Class ArtikelMain
         Me.ListenVk100_Ohne_Kupfer.EvrovanDataBoundProzentBox = False
         Me.ListenVk100_Ohne_Kupfer.EvrovanFormatEnabled = True
         Me.ListenVk100_Ohne_Kupfer.EvrovanFormatString = "#,##0.00"
-        Me.ListenVk100_Ohne_Kupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NotDefined
+        Me.ListenVk100_Ohne_Kupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.ListenVk100_Ohne_Kupfer.EvrovanOnFocusCursorOnTextEnd = False
         Me.ListenVk100_Ohne_Kupfer.EvrovanOnFocusTextSelected = False
         Me.ListenVk100_Ohne_Kupfer.EvrovanProzentAusgabeAktivieren = False
@@ -825,7 +825,7 @@ Partial Class ArtikelMain
         Me.ListenVk_Ohne_Kupfer.EvrovanDataBoundProzentBox = False
         Me.ListenVk_Ohne_Kupfer.EvrovanFormatEnabled = True
         Me.ListenVk_Ohne_Kupfer.EvrovanFormatString = "#,##0.00"
-        Me.ListenVk_Ohne_Kupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NotDefined
+        Me.ListenVk_Ohne_Kupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.ListenVk_Ohne_Kupfer.EvrovanOnFocusCursorOnTextEnd = False
         Me.ListenVk_Ohne_Kupfer.EvrovanOnFocusTextSelected = False
         Me.ListenVk_Ohne_Kupfer.EvrovanProzentAusgabeAktivieren = False
@@ -845,7 +845,7 @@ Partial Class ArtikelMain
         Me.EK_Ohne_Kupfer.EvrovanDataBoundProzentBox = False
         Me.EK_Ohne_Kupfer.EvrovanFormatEnabled = True
         Me.EK_Ohne_Kupfer.EvrovanFormatString = "#,##0.00"
-        Me.EK_Ohne_Kupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NotDefined
+        Me.EK_Ohne_Kupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.EK_Ohne_Kupfer.EvrovanOnFocusCursorOnTextEnd = False
         Me.EK_Ohne_Kupfer.EvrovanOnFocusTextSelected = False
         Me.EK_Ohne_Kupfer.EvrovanProzentAusgabeAktivieren = False
@@ -874,7 +874,7 @@ Partial Class ArtikelMain
         Me.ZuschlagVkKleinteile_Kupfer.EvrovanDataBoundProzentBox = False
         Me.ZuschlagVkKleinteile_Kupfer.EvrovanFormatEnabled = True
         Me.ZuschlagVkKleinteile_Kupfer.EvrovanFormatString = "#,##0.00"
-        Me.ZuschlagVkKleinteile_Kupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NotDefined
+        Me.ZuschlagVkKleinteile_Kupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.ZuschlagVkKleinteile_Kupfer.EvrovanOnFocusCursorOnTextEnd = False
         Me.ZuschlagVkKleinteile_Kupfer.EvrovanOnFocusTextSelected = False
         Me.ZuschlagVkKleinteile_Kupfer.EvrovanProzentAusgabeAktivieren = False
@@ -903,7 +903,7 @@ Partial Class ArtikelMain
         Me.ZuschlagVk_Kupfer.EvrovanDataBoundProzentBox = False
         Me.ZuschlagVk_Kupfer.EvrovanFormatEnabled = True
         Me.ZuschlagVk_Kupfer.EvrovanFormatString = "#,##0.00"
-        Me.ZuschlagVk_Kupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NotDefined
+        Me.ZuschlagVk_Kupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.ZuschlagVk_Kupfer.EvrovanOnFocusCursorOnTextEnd = False
         Me.ZuschlagVk_Kupfer.EvrovanOnFocusTextSelected = False
         Me.ZuschlagVk_Kupfer.EvrovanProzentAusgabeAktivieren = False
@@ -932,7 +932,7 @@ Partial Class ArtikelMain
         Me.ListenVk100_Kupfer.EvrovanDataBoundProzentBox = False
         Me.ListenVk100_Kupfer.EvrovanFormatEnabled = True
         Me.ListenVk100_Kupfer.EvrovanFormatString = "#,##0.00"
-        Me.ListenVk100_Kupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NotDefined
+        Me.ListenVk100_Kupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.ListenVk100_Kupfer.EvrovanOnFocusCursorOnTextEnd = False
         Me.ListenVk100_Kupfer.EvrovanOnFocusTextSelected = False
         Me.ListenVk100_Kupfer.EvrovanProzentAusgabeAktivieren = False
@@ -961,7 +961,7 @@ Partial Class ArtikelMain
         Me.ListenVk_Kupfer.EvrovanDataBoundProzentBox = False
         Me.ListenVk_Kupfer.EvrovanFormatEnabled = True
         Me.ListenVk_Kupfer.EvrovanFormatString = "#,##0.00"
-        Me.ListenVk_Kupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NotDefined
+        Me.ListenVk_Kupfer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.ListenVk_Kupfer.EvrovanOnFocusCursorOnTextEnd = False
         Me.ListenVk_Kupfer.EvrovanOnFocusTextSelected = False
         Me.ListenVk_Kupfer.EvrovanProzentAusgabeAktivieren = False

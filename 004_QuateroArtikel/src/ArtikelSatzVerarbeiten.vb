@@ -476,7 +476,7 @@ Partial Public Class Sätze
         ''' The ID is fetched once and limits every working-table query of this object.
         ''' </summary>
         Public Sub New()
-            m_ProgId = Artikel_DatenHandling.GetProgId
+            m_ProgId = SharedFunktionen.GetProgId
 
         End Sub
     End Class

@@ -230,7 +230,7 @@ Partial Public Class ArtikelSuche
                         strSQL = "UPDATE ArtikelUGS SET Sortierung=" & Sortierung - 1 & " WHERE  ProGID='" & m_ArtikelSuche.m_ProgId & "' AND Sortierung=999999"
                         blnResult = DatenHandling_Tools.SqlConnector.RunSql(strSQL)
                     Else
-                        EvrovanMsgBox.Show("Anfang erreicht", EvrovanMsgBoxStyle.OKOnly)
+                        EvrovanMsgBox.Show("Anfang erreicht", EvrovanMsgBoxStyle.ButtonOKOnly)
                     End If
                 ElseIf Richtung = "Runter" Then
                     ' The highest Sortierung over all rows of this program id marks the end of
@@ -243,7 +243,7 @@ Partial Public Class ArtikelSuche
                         strSQL = "UPDATE ArtikelUGS SET Sortierung=" & Sortierung + 1 & " WHERE  ProGID='" & m_ArtikelSuche.m_ProgId & "' AND Sortierung=999999"
                         blnResult = DatenHandling_Tools.SqlConnector.RunSql(strSQL)
                     Else
-                        EvrovanMsgBox.Show("Ende erreicht", EvrovanMsgBoxStyle.OKOnly)
+                        EvrovanMsgBox.Show("Ende erreicht", EvrovanMsgBoxStyle.ButtonOKOnly)
                     End If
                 End If
             Else
@@ -676,7 +676,7 @@ Partial Public Class ArtikelSuche
                 If UtilInt.NumLeer(KopfID) Then
                     KopfID = GetNotizZettelID()
                 End If
-                blnRes = EvrovanMsgBox.Show("Notiz " & Bezeichnung & " mit allen Artikeln löschen", EvrovanMsgBoxStyle.YesNo + EvrovanMsgBoxStyle.Exclamation, "löschen", "nicht löschen", "Notiz löschen") = EvrovanMsgBoxResult.Yes
+                blnRes = EvrovanMsgBox.Show("Notiz " & Bezeichnung & " mit allen Artikeln löschen", EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.PictureExclamation, "löschen", "nicht löschen", "Notiz löschen") = EvrovanMsgBoxResult.EvrovanYes
 
                 If blnRes Then
                     DatenHandling_Tools.SqlConnector.RunSql("DELETE FROM Artikel_Suche_Notizen WHERE ID=" & KopfID)

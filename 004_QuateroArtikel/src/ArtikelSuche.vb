@@ -155,7 +155,7 @@ Partial Public Class ArtikelSuche
 
         ' The program id scopes every ArtikelUGS row this instance reads, writes or deletes,
         ' so it must be known before any search runs.
-        m_ProgId = Artikel_DatenHandling.GetProgId()
+        m_ProgId = SharedFunktionen.GetProgId()
 
         m_SucheSortieren = globalVorgaben.Sortierung_ArtikelSuche
         m_SucheSortieren_Absteigend = globalVorgaben.Sortierung_ArtikelSuche_Absteigend
@@ -172,7 +172,7 @@ Partial Public Class ArtikelSuche
         ' m_MaxAnzahlArtikel stays, while the settings read after this block see the reloaded
         ' values.
         If m_MaxAnzahlArtikel > 300 Then
-            If EvrovanMsgBox.Show("Einstellung für maximale Anzahl der gefundenen Artikel wurde auf " & Str(m_MaxAnzahlArtikel) & " eingestellt. Dies kann zu Wartezeiten bei der Suche führen", EvrovanMsgBoxStyle.YesNo + EvrovanMsgBoxStyle.Exclamation, "suchen", "Vorgabewerte ändern", "Artikel_Finder", "MaxAnzahlHoch", "Anzahl Suchartikel hoch") = EvrovanMsgBoxResult.No Then
+            If EvrovanMsgBox.Show("Einstellung für maximale Anzahl der gefundenen Artikel wurde auf " & Str(m_MaxAnzahlArtikel) & " eingestellt. Dies kann zu Wartezeiten bei der Suche führen", EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.PictureExclamation, "suchen", "Vorgabewerte ändern", "Artikel_Finder", "MaxAnzahlHoch", "Anzahl Suchartikel hoch") = EvrovanMsgBoxResult.EvrovanNo Then
                 VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Artikel, "Finden", False, Nothing, Nothing)
                 globalVorgabenNachlesen()
             End If
@@ -893,7 +893,7 @@ Partial Public Class ArtikelSuche
                         ' Splits the term into at most MaxSuchwörter words in SuchBuffer(1) to
                         ' SuchBuffer(5); an empty term skips the split and the buffer stays
                         ' unset.
-                        SharedFunctions.SucheZerpflücken(SuchBegriff, SuchBuffer, MaxSuchwörter)
+                        SharedFunktionen.SucheZerpflücken(SuchBegriff, SuchBuffer, MaxSuchwörter)
                     End If
                     Suchen1 = UtilString.NZ(SuchBuffer(1), "")
                     Suchen2 = UtilString.NZ(SuchBuffer(2), "")
@@ -1249,7 +1249,7 @@ Partial Public Class ArtikelSuche
         'Hier wird die Verkaufsstatistik in den erweiterten Zustand versetzt, um für die 
         'Ausgabe auf dem suchgrid ermittelt zu werden
         If VKStatistikNeuRechnen() Then
-            Dim objStatisik As New Artikel_DatenHandling.Statisik
+            Dim objStatisik As New Daten.Statisik
             objStatisik.VonDatum = VonVkDatum
             objStatisik.BisDatum = BisVkDatum
             objStatisik.VonAdrGruppe = -1

@@ -241,7 +241,7 @@ Partial Class ArtikelUnterform
         Me.Controls.Add(Me.BindingNavigator1)
         Me.Controls.Add(Me.DataGridView1)
         Me.Name = "ArtikelUnterform"
-        Me.EvrovanFormModul = Quatero.Basis.FormsCore.EvrovanFormModul.ArtikelModul
+        Me.EvrovanFormModul = Quatero.Basis.FormsCore.EvrovanFormModul.Artikel
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.BindingNavigator1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.BindingNavigator1.ResumeLayout(False)

@@ -86,7 +86,7 @@ Partial Class Artikel_GelöschteBearbeiten
         Me.grdArtikel.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn8)
         Me.grdArtikel.EvrovanDGVEditColumns = Nothing
         Me.grdArtikel.EvrovanDGVRegistryKey = "EvrovanForm_grdArtikel_Gelöschte"
-        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.AlsMarkierterBestand
+        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdArtikel.TabIndex = 1
         Me.ToolTip1.SetToolTip(Me.grdArtikel, "Liste der geöschten Artikel")
         '
@@ -152,7 +152,7 @@ Partial Class Artikel_GelöschteBearbeiten
         Me.btnLöschen.Location = New System.Drawing.Point(428, 95)
         Me.btnLöschen.Name = "btnLöschen"
         Me.btnLöschen.Size = New System.Drawing.Size(121, 32)
-        Me.btnLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.EvrovanStandard
+        Me.btnLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnLöschen.EvrovanClickOnEnter = False
         Me.btnLöschen.EvrovanImageKey = Nothing
         Me.btnLöschen.TabIndex = 26
@@ -168,7 +168,7 @@ Partial Class Artikel_GelöschteBearbeiten
         Me.txtVonDatum.EvrovanDataBoundProzentBox = False
         Me.txtVonDatum.EvrovanFormatEnabled = False
         Me.txtVonDatum.EvrovanFormatString = "#,##0.00"
-        Me.txtVonDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ohneFormat
+        Me.txtVonDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtVonDatum.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVonDatum.EvrovanOnFocusTextSelected = False
         Me.txtVonDatum.EvrovanProzentAusgabeAktivieren = False
@@ -205,7 +205,7 @@ Partial Class Artikel_GelöschteBearbeiten
         Me.btnWiederherstellen.Location = New System.Drawing.Point(555, 95)
         Me.btnWiederherstellen.Name = "btnWiederherstellen"
         Me.btnWiederherstellen.Size = New System.Drawing.Size(121, 32)
-        Me.btnWiederherstellen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.EvrovanStandard
+        Me.btnWiederherstellen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnWiederherstellen.EvrovanClickOnEnter = False
         Me.btnWiederherstellen.EvrovanImageKey = Nothing
         Me.btnWiederherstellen.TabIndex = 30

@@ -102,20 +102,20 @@ Public Class Artikel_GelöschteBearbeiten
         Dim VerwendeteNichtLöschen As Boolean, MitLagerLöschen As Boolean
         ' Rights are checked before the confirmation dialog, so an unauthorised user never sees
         ' it.
-        If Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.ArtikelBearbeiten) Then
+        If Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Artikel_Bearbeiten) Then
             Quatero.Basis.Forms.EvrovanMsgBox.Show("Sie haben nicht die Berechtigung um Artikel zu bearbeiten", _
-                                                 Forms.EvrovanMsgBoxStyle.Information)
+                                                 Quatero.Basis.Forms.EvrovanMsgBoxStyle.PictureInformation)
             Return
         End If
         Antwort = Quatero.Basis.Forms.EvrovanMsgBox.Show(
-            "Alle Artikel werden endgültig gelöscht", Forms.EvrovanMsgBoxStyle.YesNo + Forms.EvrovanMsgBoxStyle.DefaultButton1,
+            "Alle Artikel werden endgültig gelöscht", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo + Quatero.Basis.Forms.EvrovanMsgBoxStyle.DefaultButtonYes,
             "Artikel löschen", "Abbrechen", "Artikel endgültig")
-        If Antwort = Forms.EvrovanMsgBoxResult.Yes Then
+        If Antwort = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
             ' DMin and DMax over the supplier's Bestellnr span every article of that supplier.
             ' Doubling single quotes keeps a code containing ' inside the SQL string.
             VonBestellNummer = SqlConnector.DMin("Bestellnr", "Artikel", "HKZ='" & Replace(m_hkz, "'", "''") & "'")
             BisBestellNummer = SqlConnector.DMax("Bestellnr", "Artikel", "HKZ='" & Replace(m_hkz, "'", "''") & "'")
-            Löschdatum = NZ(txtVonDatum.Text, StringToDate("01.01.2010")) 'das ist da aufgehoben als in NULL
+            Löschdatum = Basis.Datentypen.UtilDate.NZ(txtVonDatum.Text, StringToDate("01.01.2010")) 'das ist da aufgehoben als in NULL
             ' The two flags are always opposites. When checked, used articles are kept and no
             ' stock is deleted.
             MitLagerLöschen = Not chkVerwendeteNichtLöschen.Checked
@@ -141,17 +141,17 @@ Public Class Artikel_GelöschteBearbeiten
         Dim Antwort As Quatero.Basis.Forms.EvrovanMsgBoxResult
         Dim Löschdatum As Date, VonBestellNummer As String, BisBestellNummer As String
         Dim VerwendeteNichtLöschen As Boolean, MitLagerLöschen As Boolean
-        If Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.ArtikelBearbeiten) Then
+        If Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Artikel_Bearbeiten) Then
             Quatero.Basis.Forms.EvrovanMsgBox.Show("Sie haben nicht die Berechtigung um Artikel zu bearbeiten", _
-                                                 Forms.EvrovanMsgBoxStyle.Information)
+                                                 Quatero.Basis.Forms.EvrovanMsgBoxStyle.PictureInformation)
             Return
         End If
         Antwort = Quatero.Basis.Forms.EvrovanMsgBox.Show("Der aktuelle Artikel wird endgültig gelöscht", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton1, "Artikel löschen", "Abbrechen", "Artikel endgültig löschen")
         If Antwort = MsgBoxResult.Yes Then
             ' Von and Bis are the same Bestellnr, so the range covers only the selected row. The
             ' row was selected by grdArtikel_MouseClick before the menu opened.
-            VonBestellNummer = NZ(grdArtikel.SelectedRows(0).Cells("BestellNr").Value, "")
-            BisBestellNummer = NZ(grdArtikel.SelectedRows(0).Cells("BestellNr").Value, "")
+            VonBestellNummer = Basis.Datentypen.UtilString.NZ(grdArtikel.SelectedRows(0).Cells("BestellNr").Value, "")
+            BisBestellNummer = Basis.Datentypen.UtilString.NZ(grdArtikel.SelectedRows(0).Cells("BestellNr").Value, "")
             ' A far-future cut-off means the date filter never excludes the chosen article,
             ' whatever its deletion date.
             Löschdatum = StringToDate("01.01.2199") ''Löschen ab heute
@@ -164,16 +164,16 @@ Public Class Artikel_GelöschteBearbeiten
     Protected Sub popUp_Artikel_Wiederherstellen_Click(ByVal sender As Object, ByVal e As EventArgs)
         Dim Löschdatum As Date, VonBestellNummer As String, BisBestellNummer As String
         Dim Antwort As Quatero.Basis.Forms.EvrovanMsgBoxResult
-        If Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.ArtikelBearbeiten) Then
+        If Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Artikel_Bearbeiten) Then
             Quatero.Basis.Forms.EvrovanMsgBox.Show("Sie haben nicht die Berechtigung um Artikel zu bearbeiten", _
-                                                 Forms.EvrovanMsgBoxStyle.Information)
+                                                 Quatero.Basis.Forms.EvrovanMsgBoxStyle.PictureInformation)
             Return
         End If
         Antwort = Quatero.Basis.Forms.EvrovanMsgBox.Show("Der aktuelle Artikel wird wiederhergestellt", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton1, "Artikel wiederherstellen", "Abbrechen", "Gelöschten Artikel wiederherstellen")
         If Antwort = MsgBoxResult.Yes Then
             ' Same single-article range as the context-menu purge.
-            VonBestellNummer = NZ(grdArtikel.SelectedRows(0).Cells("BestellNr").Value, "")
-            BisBestellNummer = NZ(grdArtikel.SelectedRows(0).Cells("BestellNr").Value, "")
+            VonBestellNummer = Basis.Datentypen.UtilString.NZ(grdArtikel.SelectedRows(0).Cells("BestellNr").Value, "")
+            BisBestellNummer = Basis.Datentypen.UtilString.NZ(grdArtikel.SelectedRows(0).Cells("BestellNr").Value, "")
             Löschdatum = StringToDate("01.01.2199") ''Löschen ab heute
             WiederherstellenStart(VonBestellNummer, BisBestellNummer, Löschdatum)
             ArtikelGridSetzen()
@@ -202,19 +202,19 @@ Public Class Artikel_GelöschteBearbeiten
     Private Sub btnWiederherstellen_Click(sender As System.Object, e As System.EventArgs) Handles btnWiederherstellen.Click
         Dim Antwort As Quatero.Basis.Forms.EvrovanMsgBoxResult
         Dim Löschdatum As Date, VonBestellNummer As String, BisBestellNummer As String
-        If Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.ArtikelBearbeiten) Then
+        If Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Artikel_Bearbeiten) Then
             Quatero.Basis.Forms.EvrovanMsgBox.Show("Sie haben nicht die Berechtigung um Artikel zu bearbeiten", _
-                                                 Forms.EvrovanMsgBoxStyle.Information)
+                                                 Quatero.Basis.Forms.EvrovanMsgBoxStyle.PictureInformation)
             Return
         End If
         Antwort = Quatero.Basis.Forms.EvrovanMsgBox.Show(
-            "Alle gelöschten Artikel werden wiederhergestellt", Forms.EvrovanMsgBoxStyle.YesNo + Forms.EvrovanMsgBoxStyle.DefaultButton1,
+            "Alle gelöschten Artikel werden wiederhergestellt", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo + Quatero.Basis.Forms.EvrovanMsgBoxStyle.DefaultButtonYes,
             "Artikel wiederherstellen", "Abbrechen", "Gelöschte Artikel wiederherstellen")
-        If Antwort = Forms.EvrovanMsgBoxResult.Yes Then
+        If Antwort = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
             VonBestellNummer = SqlConnector.DMin("Bestellnr", "Artikel", "HKZ='" & Replace(m_hkz, "'", "''") & "'")
             BisBestellNummer = SqlConnector.DMax("Bestellnr", "Artikel", "HKZ='" & Replace(m_hkz, "'", "''") & "'")
             ' Restore uses the same supplier range and date cut-off as the purge-all button.
-            Löschdatum = NZ(txtVonDatum.Text, StringToDate("01.01.2010")) 'das ist da aufgehoben als in NULL
+            Löschdatum = Basis.Datentypen.UtilDate.NZ(txtVonDatum.Text, StringToDate("01.01.2010")) 'das ist da aufgehoben als in NULL
             WiederherstellenStart(VonBestellNummer, BisBestellNummer, Löschdatum)
             ArtikelGridSetzen()
         End If

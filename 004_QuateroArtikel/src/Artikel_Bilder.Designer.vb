@@ -140,7 +140,7 @@ Partial Class Artikel_Bilder
         Me.BildMinus.Location = New System.Drawing.Point(31, 263)
         Me.BildMinus.Name = "BildMinus"
         Me.BildMinus.Size = New System.Drawing.Size(26, 24)
-        Me.BildMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.small
+        Me.BildMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.BildMinus.EvrovanClickOnEnter = False
         Me.BildMinus.EvrovanImageKey = "Minus"
         Me.BildMinus.TabIndex = 28
@@ -153,7 +153,7 @@ Partial Class Artikel_Bilder
         Me.BildPlus.Location = New System.Drawing.Point(4, 263)
         Me.BildPlus.Name = "BildPlus"
         Me.BildPlus.Size = New System.Drawing.Size(26, 24)
-        Me.BildPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.small
+        Me.BildPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.BildPlus.EvrovanClickOnEnter = False
         Me.BildPlus.EvrovanImageKey = "Plus"
         Me.BildPlus.TabIndex = 27

@@ -63,7 +63,7 @@ Public Class Artikel_Bilder
                          Optional ByVal BildGleichAnzeigen As Boolean = True)
         ' With MitFrage False no question is asked.
         If MitFrage = False OrElse EvrovanMsgBox.Show("Neues Bild Artikel zuweisen", _
-                    EvrovanMsgBoxStyle.mbcJaNein, _
+                    EvrovanMsgBoxStyle.ButtonYesNo, _
                     "Neues Bild", _
                     "Kein Bild", _
                     "Artikel_Bilder", _
@@ -99,7 +99,7 @@ Public Class Artikel_Bilder
     Private Sub BildLöschen()
 
         If EvrovanMsgBox.Show("Aktuelles Bild löschen", _
-                    EvrovanMsgBoxStyle.mbcJaNein_CancelDefault, _
+                    EvrovanMsgBoxStyle.DefaultButtonNo, _
                     "Löschen", _
                     "Nicht löschen", _
                     "Artikel_Bilder", _
@@ -117,7 +117,7 @@ Public Class Artikel_Bilder
                     DatenHandling_Tools.SqlConnector.RunSql(strSql)
                     grdBilderSetzen()
                 Else
-                    EvrovanMsgBox.Show("Es wurde kein Bild ausgewählt", EvrovanMsgBoxStyle.mbcOk, "löschen nicht möglich")
+                    EvrovanMsgBox.Show("Es wurde kein Bild ausgewählt", EvrovanMsgBoxStyle.ButtonOKOnly, "löschen nicht möglich")
                 End If
             End If
 

@@ -137,7 +137,7 @@ Partial Class Artikel_Datanorm
         Me.btnProtokolle.Location = New System.Drawing.Point(769, 35)
         Me.btnProtokolle.Name = "btnProtokolle"
         Me.btnProtokolle.Size = New System.Drawing.Size(105, 32)
-        Me.btnProtokolle.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.middle_size
+        Me.btnProtokolle.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnProtokolle.EvrovanClickOnEnter = False
         Me.btnProtokolle.EvrovanImageKey = "Vorschau"
         Me.btnProtokolle.TabIndex = 67
@@ -188,7 +188,7 @@ Partial Class Artikel_Datanorm
         Me.VorgabenÖffnen.Location = New System.Drawing.Point(10, 19)
         Me.VorgabenÖffnen.Name = "VorgabenÖffnen"
         Me.VorgabenÖffnen.Size = New System.Drawing.Size(26, 24)
-        Me.VorgabenÖffnen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.small_size
+        Me.VorgabenÖffnen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.VorgabenÖffnen.EvrovanClickOnEnter = False
         Me.VorgabenÖffnen.EvrovanImageKey = "Einstellungen"
         Me.VorgabenÖffnen.TabIndex = 64
@@ -222,7 +222,7 @@ Partial Class Artikel_Datanorm
         Me.WebFirmenDazu.Location = New System.Drawing.Point(10, 125)
         Me.WebFirmenDazu.Name = "WebFirmenDazu"
         Me.WebFirmenDazu.Size = New System.Drawing.Size(26, 24)
-        Me.WebFirmenDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.small_size
+        Me.WebFirmenDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.WebFirmenDazu.EvrovanClickOnEnter = False
         Me.WebFirmenDazu.EvrovanImageKey = ""
         Me.WebFirmenDazu.TabIndex = 70
@@ -249,7 +249,7 @@ Partial Class Artikel_Datanorm
         Me.TransferStart.Location = New System.Drawing.Point(413, 277)
         Me.TransferStart.Name = "TransferStart"
         Me.TransferStart.Size = New System.Drawing.Size(38, 44)
-        Me.TransferStart.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.large_size
+        Me.TransferStart.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.TransferStart.EvrovanClickOnEnter = False
         Me.TransferStart.EvrovanImageKey = "Datentransfer"
         Me.TransferStart.TabIndex = 72
@@ -265,7 +265,7 @@ Partial Class Artikel_Datanorm
         Me.ListeLöschen.Location = New System.Drawing.Point(375, 63)
         Me.ListeLöschen.Name = "ListeLöschen"
         Me.ListeLöschen.Size = New System.Drawing.Size(26, 24)
-        Me.ListeLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.small_size
+        Me.ListeLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.ListeLöschen.EvrovanClickOnEnter = False
         Me.ListeLöschen.EvrovanImageKey = "Refresh"
         Me.ListeLöschen.TabIndex = 69
@@ -280,7 +280,7 @@ Partial Class Artikel_Datanorm
         Me.btnDateiAufPlatteLöschen.Location = New System.Drawing.Point(6, 404)
         Me.btnDateiAufPlatteLöschen.Name = "btnDateiAufPlatteLöschen"
         Me.btnDateiAufPlatteLöschen.Size = New System.Drawing.Size(27, 32)
-        Me.btnDateiAufPlatteLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.large_size
+        Me.btnDateiAufPlatteLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnDateiAufPlatteLöschen.EvrovanClickOnEnter = False
         Me.btnDateiAufPlatteLöschen.EvrovanImageKey = "Minus"
         Me.btnDateiAufPlatteLöschen.TabIndex = 75
@@ -295,7 +295,7 @@ Partial Class Artikel_Datanorm
         Me.Quell_Pfad_Suchen.Location = New System.Drawing.Point(375, 28)
         Me.Quell_Pfad_Suchen.Name = "Quell_Pfad_Suchen"
         Me.Quell_Pfad_Suchen.Size = New System.Drawing.Size(26, 24)
-        Me.Quell_Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.small_size
+        Me.Quell_Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.Quell_Pfad_Suchen.EvrovanClickOnEnter = False
         Me.Quell_Pfad_Suchen.EvrovanImageKey = "OpenFolder"
         Me.Quell_Pfad_Suchen.TabIndex = 63
@@ -310,7 +310,7 @@ Partial Class Artikel_Datanorm
         Me.Start.Location = New System.Drawing.Point(47, 404)
         Me.Start.Name = "Start"
         Me.Start.Size = New System.Drawing.Size(87, 32)
-        Me.Start.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.large_size
+        Me.Start.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.Start.EvrovanClickOnEnter = False
         Me.Start.EvrovanImageKey = "OK"
         Me.Start.TabIndex = 65
@@ -343,7 +343,7 @@ Partial Class Artikel_Datanorm
         Me.HauptContainer.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.HauptContainer.EvrovanSCPanel2MinSize = 25
         Me.HauptContainer.EvrovanSCSplitterRegistryKey = "Artikel_DatanormEinspielen"
-        Me.HauptContainer.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.Width
+        Me.HauptContainer.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.HauptContainer.EvrovanSplitterLineEnabled = True
         Me.HauptContainer.TabIndex = 72
         '
@@ -392,7 +392,7 @@ Partial Class Artikel_Datanorm
         Me.grdZipExe.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn23)
         Me.grdZipExe.EvrovanDGVEditColumns = Nothing
         Me.grdZipExe.EvrovanDGVRegistryKey = "EvrovanForm_grdZipExe"
-        Me.grdZipExe.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdZipExe.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdZipExe.TabIndex = 72
         Me.grdZipExe.Visible = False
         '
@@ -443,7 +443,7 @@ Partial Class Artikel_Datanorm
         Me.grdWebFirmen.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn29)
         Me.grdWebFirmen.EvrovanDGVEditColumns = Nothing
         Me.grdWebFirmen.EvrovanDGVRegistryKey = "Datanorm_OnlineFirmen"
-        Me.grdWebFirmen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdWebFirmen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdWebFirmen.TabIndex = 2
         Me.grdWebFirmen.Tag = "Online;"
         '
@@ -546,7 +546,7 @@ Partial Class Artikel_Datanorm
         Me.grdDatanormDateien.EvrovanDGVColsNotInvisible = Nothing
         Me.grdDatanormDateien.EvrovanDGVEditColumns = Nothing
         Me.grdDatanormDateien.EvrovanDGVRegistryKey = ""
-        Me.grdDatanormDateien.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.ColumnsOnly
+        Me.grdDatanormDateien.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.grdDatanormDateien.TabIndex = 67
         '
         'lblVerarbeitung
@@ -613,7 +613,7 @@ Partial Class Artikel_Datanorm
         Me.grdWebDateien.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn9)
         Me.grdWebDateien.EvrovanDGVEditColumns = Nothing
         Me.grdWebDateien.EvrovanDGVRegistryKey = "Datanorm_OnlineDateien"
-        Me.grdWebDateien.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdWebDateien.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdWebDateien.TabIndex = 0
         '
         'Artikel_Datanorm
@@ -629,10 +629,10 @@ Partial Class Artikel_Datanorm
         Me.EvrovanFormBackupTop = -175
         Me.EvrovanFormControlsEnabledSetzen = True
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Artikel_Datanorm
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Datanorm
         Me.EvrovanFormModul = Quatero.Basis.FormsCore.EvrovanFormModul.Artikel
         Me.EvrovanFormTabWithEnterEnabled = True
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.None
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.Text = "Datanorm"
         Me.DataOptionen.ResumeLayout(False)
         Me.DataOptionen.PerformLayout()

@@ -186,7 +186,7 @@ Public Class Artikel_Datanorm
         For Each dR As DataRow In dt.Rows
             bExists = File.Exists(UtilString.NZ(dR("Datei")))
             If Not bExists Then
-                EvrovanMsgBox.Show("Die Datei: " & UtilString.NZ(dR("Datei")) & " konnte nicht gefunden werden - Einspielen nicht möglich", EvrovanMsgBoxStyle.Warnung)
+                EvrovanMsgBox.Show("Die Datei: " & UtilString.NZ(dR("Datei")) & " konnte nicht gefunden werden - Einspielen nicht möglich", EvrovanMsgBoxStyle.PictureExclamation)
                 Artikel_SqlConnector.SqlConnector.RunSql("Update DatanormDateienEingespielt SET Einspielen=0 WHERE ID=" & dR("ID"))
             End If
         Next
@@ -213,9 +213,9 @@ Public Class Artikel_Datanorm
         If m_Datanorm.MarkierteDateienVorhanden Then
             Dim ret As Integer
             If Not m_AutomatikModus Then
-                ret = EvrovanMsgBox.Show("Es sind noch zum Einspielen markierte Dateien vorhanden.", EvrovanMsgBoxStyle.Fragestellung, "Markierung behalten", "Markierung entfernen", "Dateien zum Einspielen gefunden")
+                ret = EvrovanMsgBox.Show("Es sind noch zum Einspielen markierte Dateien vorhanden.", EvrovanMsgBoxStyle.ButtonYesNo, "Markierung behalten", "Markierung entfernen", "Dateien zum Einspielen gefunden")
             End If
-            If ret = EvrovanMsgBoxResult.Nein Then
+            If ret = EvrovanMsgBoxResult.EvrovanNo Then
                 Artikel_SqlConnector.SqlConnector.RunSql("Update DatanormDateienEingespielt SET Einspielen=0 WHERE Einspielen<>0")
                 ListeLöschenUndNeuEinlesen()
             Else
@@ -242,9 +242,9 @@ Public Class Artikel_Datanorm
 
     Private Sub ListeLöschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListeLöschen.Click
         Dim Ans As EvrovanMsgBoxResult
-        Ans = EvrovanMsgBox.Show("Liste aktualisieren und Verzeichnis neu einlesen", EvrovanMsgBoxStyle.Fragestellung, "aktualisieren", "Abbrechen")
+        Ans = EvrovanMsgBox.Show("Liste aktualisieren und Verzeichnis neu einlesen", EvrovanMsgBoxStyle.ButtonYesNo, "aktualisieren", "Abbrechen")
 
-        If Ans = EvrovanMsgBoxResult.Ja Then
+        If Ans = EvrovanMsgBoxResult.EvrovanYes Then
             ListeLöschenUndNeuEinlesen()
         End If
     End Sub
@@ -292,8 +292,8 @@ Public Class Artikel_Datanorm
         ' Einspielen starten
         '
         ' Check Berechtigung
-        If Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.DatenImportExport) Then
-            EvrovanMsgBox.Show("Sie haben nicht die Berechtigung um Datanormdaten einzuspielen", EvrovanMsgBoxStyle.Fehlermeldung)
+        If Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Schnittstellen) Then
+            EvrovanMsgBox.Show("Sie haben nicht die Berechtigung um Datanormdaten einzuspielen", EvrovanMsgBoxStyle.PictureCritical)
             Exit Sub
         End If
 
@@ -312,7 +312,7 @@ Public Class Artikel_Datanorm
                 '
                 ' Vorgabe-Datanorm Aufrufen
                 '
-                Quatero.Basis.Vorgaben.VorgabeApp.OpenVorgabewerte(Vorgaben.VorgabeParentNode.Artikel, "Datanorm", True, Nothing, Vorgaben.VorgabeBaumConfigFile.Standard)
+                Quatero.Basis.Vorgaben.VorgabeApp.OpenVorgabewerte(Vorgaben.VorgabeParentNode.Artikel, "Datanorm", True, Nothing, Vorgaben.VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
                 VorgabenVerwalten.globalVorgabenNachlesen()
                 m_Datanorm.VorgabenNachlesen()
                 ListeLöschenUndNeuEinlesen()
@@ -325,7 +325,7 @@ Public Class Artikel_Datanorm
             dauer = UtilInt.NZ(m_Datanorm.EinspielZeitErrechnen(True), 0) ' True=Einspielen
 
             If dauer = -1 Then
-                EvrovanMsgBox.Show("Bitte wähelen Sie die einzuspielenden Dateien neu aus", EvrovanMsgBoxStyle.Fehlermeldung)
+                EvrovanMsgBox.Show("Bitte wähelen Sie die einzuspielenden Dateien neu aus", EvrovanMsgBoxStyle.PictureCritical)
                 GrdDatanormDateienAktualisieren()
                 Exit Sub
             End If
@@ -335,8 +335,8 @@ Public Class Artikel_Datanorm
                 If chkImmerPrüfen.Checked Then DatanormPrüfen(True)
             End If
 
-            If m_AutomatikModus OrElse (EvrovanMsgBox.Show("Ausgewählte Datanormdateien für Händler:" & m_HKZ & " jetzt einlesen", EvrovanMsgBoxStyle.Fragestellung, "Einlesen starten", "Abbrechen", "Datanorm") _
-                           = EvrovanMsgBoxResult.Ja) Then
+            If m_AutomatikModus OrElse (EvrovanMsgBox.Show("Ausgewählte Datanormdateien für Händler:" & m_HKZ & " jetzt einlesen", EvrovanMsgBoxStyle.ButtonYesNo, "Einlesen starten", "Abbrechen", "Datanorm") _
+                           = EvrovanMsgBoxResult.EvrovanYes) Then
                 '
                 ' Wichtig der Artikelzug muß am Ende der Einspieldaten sein.
                 '
@@ -345,7 +345,7 @@ Public Class Artikel_Datanorm
                     Ans2 = -1 ' bedeutet Dateien nach Einspielen löschen
                 Else
                     ' The answer goes on unchanged as the delete option of DatanormEinspielen.
-                    Ans2 = EvrovanMsgBox.Show("Sollen die Datanormdateien nach dem Einspielen gelöscht werden", EvrovanMsgBoxStyle.Fragestellung, "Nach Einspielen löschen", "nicht löschen", "Datanormdateien")
+                    Ans2 = EvrovanMsgBox.Show("Sollen die Datanormdateien nach dem Einspielen gelöscht werden", EvrovanMsgBoxStyle.ButtonYesNo, "Nach Einspielen löschen", "nicht löschen", "Datanormdateien")
                 End If
                 Cursor = Cursors.WaitCursor
 
@@ -364,8 +364,8 @@ Public Class Artikel_Datanorm
                 ' replaced, so the user is asked. Only Ja switches replacement on.
                 If m_Datanorm.Vorgaben.FaktorLohnÄndern <> 1 AndAlso Not m_Datanorm.Vorgaben.LohnMinutenErsetzen Then
                     If EvrovanMsgBox.Show("Aktuell ist in den Vorgaben eingestellt, dass die Lohnminuten nicht gesetzt werden sollen." _
-                                       , EvrovanMsgBoxStyle.Fragestellung, "Lohnminuten trotzdem ersetzen", "Lohnminuten auf 0 setzen", "Datanorm") _
-                                   = EvrovanMsgBoxResult.Ja Then
+                                       , EvrovanMsgBoxStyle.ButtonYesNo, "Lohnminuten trotzdem ersetzen", "Lohnminuten auf 0 setzen", "Datanorm") _
+                                   = EvrovanMsgBoxResult.EvrovanYes Then
                         m_Datanorm.Vorgaben.LohnMinutenErsetzen = True
                     End If
 
@@ -403,10 +403,10 @@ Public Class Artikel_Datanorm
 
     Private Sub Start_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start.Click
         Dim Ans As Integer
-        Ans = EvrovanMsgBox.Show("Wenn Sie die Datanormdateien nicht sofort einspielen möchten, können Sie auch einen späteren Zeitpunkt für das Einspielen festlegen", EvrovanMsgBoxStyle.FrageWiederholen, "Zeitpunkt festlegen", "sofort Einspielen", "Datanorm", "DataZeitpunkt", "Datanorm einspielen")
+        Ans = EvrovanMsgBox.Show("Wenn Sie die Datanormdateien nicht sofort einspielen möchten, können Sie auch einen späteren Zeitpunkt für das Einspielen festlegen", EvrovanMsgBoxStyle.ButtonYesNo, "Zeitpunkt festlegen", "sofort Einspielen", "Datanorm", "DataZeitpunkt", "Datanorm einspielen")
 
-        If Ans = EvrovanMsgBoxResult.Ja Then
-            Quatero.Basis.Vorgaben.VorgabeApp.OpenVorgabewerte(Vorgaben.VorgabeParentNode.Artikel, "Datanorm", True, Nothing, Vorgaben.VorgabeBaumConfigFile.Standard)
+        If Ans = EvrovanMsgBoxResult.EvrovanYes Then
+            Quatero.Basis.Vorgaben.VorgabeApp.OpenVorgabewerte(Vorgaben.VorgabeParentNode.Artikel, "Datanorm", True, Nothing, Vorgaben.VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
             VorgabenVerwalten.globalVorgabenNachlesen()
             Exit Sub
         End If
@@ -553,7 +553,7 @@ Public Class Artikel_Datanorm
     ''' </summary>
     Private Sub ZipDatenLöschenFrage(ByVal Dateiname As String)
         MsgBox("Daten entpackt")
-        If EvrovanMsgBox.Show("Daten wurden entpackt", EvrovanMsgBoxStyle.Fragestellung, "Zip Datei löschen", "Datei behalten", Dateiname & " jetzt löschen") = EvrovanMsgBoxResult.Ja Then
+        If EvrovanMsgBox.Show("Daten wurden entpackt", EvrovanMsgBoxStyle.ButtonYesNo, "Zip Datei löschen", "Datei behalten", Dateiname & " jetzt löschen") = EvrovanMsgBoxResult.EvrovanYes Then
             Kill(Dateiname)
         End If
     End Sub
@@ -598,8 +598,8 @@ Public Class Artikel_Datanorm
             m_Datanorm.DatanormDatenPrüfen()
             Cursor = Cursors.Default
         Else
-            Ans = EvrovanMsgBox.Show("Datanormdateien werden geprüft und im Anschluss wird ein Protokoll angezeigt", EvrovanMsgBoxStyle.Fragestellung, "Daten prüfen", "Abbrechen", "Datanormdateien prüfen")
-            If Ans = EvrovanMsgBoxResult.Ja Then
+            Ans = EvrovanMsgBox.Show("Datanormdateien werden geprüft und im Anschluss wird ein Protokoll angezeigt", EvrovanMsgBoxStyle.ButtonYesNo, "Daten prüfen", "Abbrechen", "Datanormdateien prüfen")
+            If Ans = EvrovanMsgBoxResult.EvrovanYes Then
                 Cursor = Cursors.WaitCursor
                 m_Datanorm.DatanormDatenPrüfen()
                 Cursor = Cursors.Default
@@ -716,7 +716,7 @@ Public Class Artikel_Datanorm
             Me.HauptContainer.EvrovanSplitterLineEnabled = True
             Me.HauptContainer.Panel1Collapsed = False
             GrdWebFirmenSetzen()
-            EvrovanMsgBox.Show("Bitte wählen Sie die gewünschte Datanormdatei aus und ziehen diese dann mit der Maus (linke Maustaste gedrückt halten) in den rechten Bildschirm.", EvrovanMsgBoxStyle.Mitteilung, "", "", "Artikel_Datanorm_online", "Datanorm einspielen", "Drag und Drop")
+            EvrovanMsgBox.Show("Bitte wählen Sie die gewünschte Datanormdatei aus und ziehen diese dann mit der Maus (linke Maustaste gedrückt halten) in den rechten Bildschirm.", EvrovanMsgBoxStyle.PictureInformation, "", "", "Artikel_Datanorm_online", "Datanorm einspielen", "Drag und Drop")
         Else
         End If
     End Sub
@@ -859,7 +859,7 @@ Public Class Artikel_Datanorm
 
     Private Sub OfflineExeDateienVerarbeiten(ByVal ZipExeDatei As String)
         If UtilString.IsStringLeer(UtilString.NZ(ZipExeDatei)) Then
-            EvrovanMsgBox.Show("Es wurde keine Datei ausgewählt", EvrovanMsgBoxStyle.Fehlermeldung)
+            EvrovanMsgBox.Show("Es wurde keine Datei ausgewählt", EvrovanMsgBoxStyle.PictureCritical)
             Exit Sub
         End If
 
@@ -929,7 +929,7 @@ Public Class Artikel_Datanorm
         Dim SourceDatei, TargetDatei As String
 
         If UtilString.IsStringLeer(grdWebDateien.Dateiname) Then
-            EvrovanMsgBox.Show("Es wurde keine Datei zum Laden ausgewählt", EvrovanMsgBoxStyle.Fehlermeldung)
+            EvrovanMsgBox.Show("Es wurde keine Datei zum Laden ausgewählt", EvrovanMsgBoxStyle.PictureCritical)
             Exit Sub
         End If
 
@@ -969,7 +969,7 @@ Public Class Artikel_Datanorm
                 OfflineExeDateienVerarbeiten(UtilString.NZ(grdZipExe.SelectedRows(0).Cells("Datei").Value))
             Else
                 ' Kein Dokument markiert
-                EvrovanMsgBox.Show("Es wurde keine Datei ausgewählt", EvrovanMsgBoxStyle.Fehlermeldung)
+                EvrovanMsgBox.Show("Es wurde keine Datei ausgewählt", EvrovanMsgBoxStyle.PictureCritical)
             End If
         End If
     End Sub
@@ -1021,7 +1021,7 @@ Public Class Artikel_Datanorm
     End Sub
 
     Private Sub VorgabenÖffnen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VorgabenÖffnen.Click
-        Quatero.Basis.Vorgaben.VorgabeApp.OpenVorgabewerte(Vorgaben.VorgabeParentNode.Artikel, "Finden", True, Nothing, Vorgaben.VorgabeBaumConfigFile.Standard)
+        Quatero.Basis.Vorgaben.VorgabeApp.OpenVorgabewerte(Vorgaben.VorgabeParentNode.Artikel, "Finden", True, Nothing, Vorgaben.VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
         VorgabenVerwalten.globalVorgabenNachlesen()
     End Sub
 
@@ -1122,7 +1122,7 @@ Public Class Artikel_Datanorm
         Dim DateiMitPfad As String
         DateiMitPfad = grdDatanormDateien.SelectedRows(0).Cells("Datei").Value
 
-        If EvrovanMsgBox.Show("Möchten Sie die Datei: " & DateiMitPfad & " von Ihrem System löschen", EvrovanMsgBoxStyle.Sicherheitsabfrage, "Datei löschen", "Abbrechen", "Datanormdatei löschen") = EvrovanMsgBoxResult.Ja Then
+        If EvrovanMsgBox.Show("Möchten Sie die Datei: " & DateiMitPfad & " von Ihrem System löschen", EvrovanMsgBoxStyle.ButtonYesNo, "Datei löschen", "Abbrechen", "Datanormdatei löschen") = EvrovanMsgBoxResult.EvrovanYes Then
             If File.Exists(DateiMitPfad) Then
                 File.Delete(DateiMitPfad)
             End If

@@ -254,13 +254,13 @@ Public Class Artikel_DatenHandling
                         (UtilInt.NZ(Artikel_GlobalVar.SqlConnector.DLookUp("HKZ", "Rabattgruppen", "HKZ='" & Replace(m_HKZ, "'", "''") & "'"), 0) = 0)
 
             If Bedingung Then
-                If EvrovanMsgBox.Show("Möchten Sie den Händler wirklich löschen", , "Löschen", "Abbrechen") = MsgBoxResult.Yes Then
+                If EvrovanMsgBox.Show("Möchten Sie den Händler wirklich löschen", EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Abbrechen") = MsgBoxResult.Yes Then
                     frm.Cursor() = nCur
                     Artikel_GlobalVar.SqlConnector.RunSql(strSQL)
                     frm.Cursor() = Windows.Forms.Cursors.Default
                 End If
             Else
-                If EvrovanMsgBox.Show("Dem Händler sind noch Artikel / Warengruppen / Rabattgruppen zugeordnet. Beim Löschen des Händler werden diese (inkl. Lagerartikel) ebenfalls gelöscht", , "Auch Artikel löschen", "Abbrechen") = MsgBoxResult.Yes Then
+                If EvrovanMsgBox.Show("Dem Händler sind noch Artikel / Warengruppen / Rabattgruppen zugeordnet. Beim Löschen des Händler werden diese (inkl. Lagerartikel) ebenfalls gelöscht", EvrovanMsgBoxStyle.ButtonYesNo, "Auch Artikel löschen", "Abbrechen") = MsgBoxResult.Yes Then
                     ' These flags stay set on this instance, so any later ArtikelLöschen on the
                     ' same object also covers the whole supplier. NurArtikelEinesHändlersLöschen
                     ' is set to False here and nothing in this class sets it back to True.
@@ -297,14 +297,14 @@ Public Class Artikel_DatenHandling
 
             If Bedingung Then
                 If OhneFrage = False Then
-                    If EvrovanMsgBox.Show("Möchten Sie den Händler wirklich löschen", , "Löschen", "Abbrechen") = MsgBoxResult.Yes Then
+                    If EvrovanMsgBox.Show("Möchten Sie den Händler wirklich löschen", EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Abbrechen") = MsgBoxResult.Yes Then
                         Artikel_GlobalVar.SqlConnector.RunSql(strSQL)
                     End If
                 Else
                     Artikel_GlobalVar.SqlConnector.RunSql(strSQL)
                 End If
             Else
-                If OhneFrage OrElse EvrovanMsgBox.Show("Dem Händler sind noch Artikel / Warengruppen / Rabattgruppen zugeordnet. Beim Löschen des Händler werden diese (inkl. Lagerartikel) ebenfalls gelöscht", , "Auch Artikel löschen", "Abbrechen") = MsgBoxResult.Yes Then
+                If OhneFrage OrElse EvrovanMsgBox.Show("Dem Händler sind noch Artikel / Warengruppen / Rabattgruppen zugeordnet. Beim Löschen des Händler werden diese (inkl. Lagerartikel) ebenfalls gelöscht", EvrovanMsgBoxStyle.ButtonYesNo, "Auch Artikel löschen", "Abbrechen") = MsgBoxResult.Yes Then
                     m_GanzenHändlerLöschen = True
                     NurArtikelEinesHändlersLöschen = False
                     If ArtikelLöschen() Then
@@ -363,7 +363,7 @@ Public Class Artikel_DatenHandling
         If m_MitLagerLöschen Then
             strText = strText & " Dies betrifft auch Artikel mit Lagerbestand!"
         End If
-        Return (EvrovanMsgBox.Show(strText, , strButton1, strButton2, "Artikel_Löschen", "löschen", "Artikel löschen") = MsgBoxResult.Yes)
+        Return (EvrovanMsgBox.Show(strText, EvrovanMsgBoxStyle.ButtonYesNo, strButton1, strButton2, "Artikel_Löschen", "löschen", "Artikel löschen") = MsgBoxResult.Yes)
     End Function
 
     Private Function ArtikelLöschenAufrufen(ByVal EchtLöschen As Boolean, _
@@ -415,7 +415,7 @@ Public Class Artikel_DatenHandling
                 End If
                 If blnFremdeGefunden Then
                     strFrage = strFrage & " - Lohnminuten in den zu löschenden Artikeln. Falls Sie diese noch benötigen, klicken Sie jetzt bitte auf Abbrechen"
-                    blnFrage = (EvrovanMsgBox.Show(strFrage, , strButton1, strButton2, "Artikel_Löschen", "löschen", "Artikel löschen") = MsgBoxResult.Yes)
+                    blnFrage = (EvrovanMsgBox.Show(strFrage, EvrovanMsgBoxStyle.ButtonYesNo, strButton1, strButton2, "Artikel_Löschen", "löschen", "Artikel löschen") = MsgBoxResult.Yes)
                     ArtikelLöschenAufrufen = blnFrage
                     If Not blnFrage Then
                         Exit Function
@@ -500,13 +500,13 @@ Public Class Artikel_DatenHandling
     ''' </summary>
     Public Function Artikel_DBVoll_Löschen(ByRef frm As Basis.Forms.EvrovanForm) As Boolean
 
-        If EvrovanMsgBox.Show("ACHTUNG - alle Artikel diese Händlers: " & Me.Hkz & " wirklich löschen", , "Artikel Löschen", "Abbrechen") = MsgBoxResult.Yes Then
-            Dim blnSuWoDa As Boolean = (EvrovanMsgBox.Show("Soll die Suchwortdatei nach dem Löschen aufgebaut werden", , "JA -Suchwortdatei aufbauen", "Nein - ich muss noch mehr löschen") = MsgBoxResult.Yes)
-            If EvrovanMsgBox.Show("ACHTUNG - Diese Aktion kann nicht rückgänging gemacht werden", , "JA - Artikel Löschen", "Abbrechen") = MsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("ACHTUNG - alle Artikel diese Händlers: " & Me.Hkz & " wirklich löschen", EvrovanMsgBoxStyle.ButtonYesNo, "Artikel Löschen", "Abbrechen") = MsgBoxResult.Yes Then
+            Dim blnSuWoDa As Boolean = (EvrovanMsgBox.Show("Soll die Suchwortdatei nach dem Löschen aufgebaut werden", EvrovanMsgBoxStyle.ButtonYesNo, "JA -Suchwortdatei aufbauen", "Nein - ich muss noch mehr löschen") = MsgBoxResult.Yes)
+            If EvrovanMsgBox.Show("ACHTUNG - Diese Aktion kann nicht rückgänging gemacht werden", EvrovanMsgBoxStyle.ButtonYesNo, "JA - Artikel Löschen", "Abbrechen") = MsgBoxResult.Yes Then
                 frm.Cursor() = Windows.Forms.Cursors.WaitCursor
                 ' The log entry is written before the procedure runs, so it is there even if the
                 ' procedure fails.
-                Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.Artikelverwaltung, "Artikel löschen Händler:" & Me.Hkz & " durch geführt")
+                Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.Artikel, "Artikel löschen Händler:" & Me.Hkz & " durch geführt")
                 Dim CmdLoesche As New SqlCommand
 
                 CmdLoesche.CommandTimeout = 10800
@@ -1179,7 +1179,7 @@ Public Class Artikel_DatenHandling
                                 ' The long text is flattened for T records: ";" replaced, RTF
                                 ' turned into plain text, line breaks removed, then wrapped at 40
                                 ' characters, the width WriteTE gives one text line.
-                                strText = Tabellen_Man.ArtikelText(TextArt_Artikel.LangText, True)
+                                strText = Tabellen_Man.ArtikelText(TextArt_Artikel.ArtikelText, True)
                                 Dim LangTextMerk As Boolean = Not IsStringLeer(strText)
                                 strText = Replace(strText, ";", ":")
                                 If IsRTFText(strText) Then
@@ -1278,7 +1278,7 @@ Public Class Artikel_DatenHandling
                         ' CloseFile writes whatever is still buffered. No file is created when the
                         ' query returns no rows.
                         CloseFile()
-                        If EvrovanMsgBox.Show("Die Datei: " & m_Dateiname & " wurde erzeugt", , "Ordner öffnen", "Ordner nicht öffnen", "Datanormdatei erzeugt") = MsgBoxResult.Yes Then
+                        If EvrovanMsgBox.Show("Die Datei: " & m_Dateiname & " wurde erzeugt", EvrovanMsgBoxStyle.ButtonYesNo, "Ordner öffnen", "Ordner nicht öffnen", "Datanormdatei erzeugt") = MsgBoxResult.Yes Then
                             Shell("explorer """ & UtilString.GetPathName(m_Dateiname) & """", AppWinStyle.NormalFocus)
                         End If
                     End If
@@ -1368,7 +1368,7 @@ Public Class Artikel_DatenHandling
                         sw.WriteLine(strAktuelleZeile)
                     Next
                     sw.Close()
-                    If EvrovanMsgBox.Show("Export Datei: " & m_Dateiname & " wurde erzeugt. Möchten Sie den Ordner jetzt öffnen.", , "Ordner anzeigen", "Beenden", "Lohnminutendatei erstellen") = MsgBoxResult.Yes Then
+                    If EvrovanMsgBox.Show("Export Datei: " & m_Dateiname & " wurde erzeugt. Möchten Sie den Ordner jetzt öffnen.", EvrovanMsgBoxStyle.ButtonYesNo, "Ordner anzeigen", "Beenden", "Lohnminutendatei erstellen") = MsgBoxResult.Yes Then
                         Shell("explorer """ & m_DateiOrdner & """", AppWinStyle.NormalFocus)
                     End If
                 End If
@@ -1405,7 +1405,7 @@ Public Class Artikel_DatenHandling
 
                     Artikel_Tabelle = Artikel_SqlConnector.SqlConnector.GetData(SqlCmd)
                     ' With no rows, no file is written; the loop below needs at least one row.
-                    If NumLeer(Artikel_Tabelle.Rows.Count) Then
+                    If Basis.Datentypen.UtilInt.NumLeer(Artikel_Tabelle.Rows.Count) Then
                         EvrovanMsgBox.Show("Es konnten bei dem ausgewählten Händler leider keine Lohnminuten gefunden werden")
                         Exit Sub
                     End If
@@ -1441,7 +1441,7 @@ Public Class Artikel_DatenHandling
                         End If
                     Loop
                     sw.Close()
-                    If EvrovanMsgBox.Show("Lohnminuten Datei: " & m_Dateiname & " wurde erzeugt. Möchten Sie den Ordner jetzt öffnen.", , "Ordner anzeigen", "Beenden", "Lohnminutendatei erstellen") = MsgBoxResult.Yes Then
+                    If EvrovanMsgBox.Show("Lohnminuten Datei: " & m_Dateiname & " wurde erzeugt. Möchten Sie den Ordner jetzt öffnen.", EvrovanMsgBoxStyle.ButtonYesNo, "Ordner anzeigen", "Beenden", "Lohnminutendatei erstellen") = MsgBoxResult.Yes Then
                         Shell("explorer """ & m_DateiOrdner & """", AppWinStyle.NormalFocus)
                     End If
                 Catch ex As Exception
@@ -1550,7 +1550,7 @@ Public Class Artikel_DatenHandling
         m_GanzenHändlerLöschen = False
         m_MitLagerLöschen = True
         m_PhysikalischLöschen = Not VorgabenVerwalten.globalVorgaben.ArtikelInPapierkorb
-        StringToDate("01.01.2010", m_LöschenVorDatum)
+        Basis.Datentypen.UtilDate.StringToDate("01.01.2010", m_LöschenVorDatum)
         m_VerwendeteArtikelNichtLöschen = True
         m_AlleArtikelLöschen = False
     End Sub

@@ -407,9 +407,9 @@ Public Class Artikel_Drucken_Listen
         If AnzahlSätze = 0 Then Return False
         If AnzahlSätze > 500 Then
             Return EvrovanMsgBox.Show("Es wurden mehr als " & AnzahlSätze & " Artikel gefunden", _
-                 EvrovanMsgBoxStyle.Question + EvrovanMsgBoxStyle.YesNo, _
+                 EvrovanMsgBoxStyle.PictureInformation + EvrovanMsgBoxStyle.ButtonYesNo, _
                  "Drucken", "Nicht drucken", _
-                 "ArtikelListenDrucken", "zuViel") = EvrovanMsgBoxResult.Yes
+                 "ArtikelListenDrucken", "zuViel") = EvrovanMsgBoxResult.EvrovanYes
 
         End If
 
@@ -438,7 +438,7 @@ Public Class Artikel_Drucken_Listen
             ds.Tables.Add(dtDetail)
             ErsterDruckDS = ds
 
-        Dim clsDruck As New clsDruckAllgemein(IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Druck), _
+        Dim clsDruck As New clsDruckAllgemein(IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), _
                                                           Quatero.Basis.App.ProgPfad.DatenPfad, Quatero.Basis.App.ProgPfad.LokalerPfad)
         ' The label print passes the article table itself as the first dataset and Nothing as the
         ' second. The list prints instead pass a separate head table first and the articles
@@ -469,7 +469,7 @@ Public Class Artikel_Drucken_Listen
         dtKopf.Rows.Add(dtDetail.Rows(0).Item("HKZ"), dtDetail.Rows(0).Item("Name"))
         ErsterDruckDS.Tables.Add(dtKopf)
 
-        Dim clsDruck As New clsDruckAllgemein(IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Druck), _
+        Dim clsDruck As New clsDruckAllgemein(IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), _
                                                           Quatero.Basis.App.ProgPfad.DatenPfad, Quatero.Basis.App.ProgPfad.LokalerPfad)
         ' Head and detail are passed as separate DataSets, so the head table and the article table
         ' must not share a DataSet.
@@ -497,7 +497,7 @@ Public Class Artikel_Drucken_Listen
         dtKopf.Rows.Add(dtDetail.Rows(0).Item("HKZ"), dtDetail.Rows(0).Item("Name"))
         ErsterDruckDS.Tables.Add(dtKopf)
 
-        Dim clsDruck As New clsDruckAllgemein(IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Druck), _
+        Dim clsDruck As New clsDruckAllgemein(IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), _
                                                           Quatero.Basis.App.ProgPfad.DatenPfad, Quatero.Basis.App.ProgPfad.LokalerPfad)
         clsDruck.AddDocument(New clsAllgemeinerLLDatenProvider(FormularTyp.Artikel_netto, nVorlageNr, ErsterDruckDS, ds, "Artikel Nettoliste"), "Artikel Nettoliste")
 
@@ -525,7 +525,7 @@ Public Class Artikel_Drucken_Listen
         dtKopf.Rows.Add(dtDetail.Rows(0).Item("HKZ"), dtDetail.Rows(0).Item("Name"))
         ErsterDruckDS.Tables.Add(dtKopf)
 
-        Dim clsDruck As New clsDruckAllgemein(IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Druck), _
+        Dim clsDruck As New clsDruckAllgemein(IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), _
                                                           Quatero.Basis.App.ProgPfad.DatenPfad, Quatero.Basis.App.ProgPfad.LokalerPfad)
         clsDruck.AddDocument(New clsAllgemeinerLLDatenProvider(FormularTyp.Artikel_kurz, nVorlageNr, ErsterDruckDS, ds, "Artikel Kurzliste"), "Artikel Kurzliste")
 
@@ -551,7 +551,7 @@ Public Class Artikel_Drucken_Listen
         dtKopf.Rows.Add(dtDetail.Rows(0).Item("HKZ"), dtDetail.Rows(0).Item("Name"))
         ErsterDruckDS.Tables.Add(dtKopf)
 
-        Dim clsDruck As New clsDruckAllgemein(IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Druck), _
+        Dim clsDruck As New clsDruckAllgemein(IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), _
                                                           Quatero.Basis.App.ProgPfad.DatenPfad, Quatero.Basis.App.ProgPfad.LokalerPfad)
         clsDruck.AddDocument(New clsAllgemeinerLLDatenProvider(FormularTyp.Artikel_lang, nVorlageNr, ErsterDruckDS, ds, "Artikel Langtexte"), "Artikel Langtexte")
 
@@ -578,7 +578,7 @@ Public Class Artikel_Drucken_Listen
         dtKopf.Rows.Add(dtDetail.Rows(0).Item("HKZ"), dtDetail.Rows(0).Item("Name"))
         ErsterDruckDS.Tables.Add(dtKopf)
 
-        Dim clsDruck As New clsDruckAllgemein(IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Druck), _
+        Dim clsDruck As New clsDruckAllgemein(IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), _
                                                           Quatero.Basis.App.ProgPfad.DatenPfad, Quatero.Basis.App.ProgPfad.LokalerPfad)
         clsDruck.AddDocument(New clsAllgemeinerLLDatenProvider(FormularTyp.Artikel_ausführlich, nVorlageNr, ErsterDruckDS, ds, "Artikel ausfühlich"), "Artikel ausführlich")
 

@@ -111,7 +111,7 @@ Partial Class Artikel_Export
         Me.Quell_DatanormPfad.EvrovanDataBoundProzentBox = False
         Me.Quell_DatanormPfad.EvrovanFormatEnabled = False
         Me.Quell_DatanormPfad.EvrovanFormatString = "#,##0.00"
-        Me.Quell_DatanormPfad.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Null
+        Me.Quell_DatanormPfad.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.Quell_DatanormPfad.EvrovanOnFocusCursorOnTextEnd = False
         Me.Quell_DatanormPfad.EvrovanOnFocusTextSelected = False
         Me.Quell_DatanormPfad.EvrovanProzentAusgabeAktivieren = False
@@ -125,7 +125,7 @@ Partial Class Artikel_Export
         Me.Start.Location = New System.Drawing.Point(318, 58)
         Me.Start.Name = "Start"
         Me.Start.Size = New System.Drawing.Size(105, 32)
-        Me.Start.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.großerHD720
+        Me.Start.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.Start.EvrovanClickOnEnter = False
         Me.Start.EvrovanImageKey = ""
         Me.Start.TabIndex = 26
@@ -141,7 +141,7 @@ Partial Class Artikel_Export
         Me.Quell_Pfad_Suchen.Location = New System.Drawing.Point(397, 28)
         Me.Quell_Pfad_Suchen.Name = "Quell_Pfad_Suchen"
         Me.Quell_Pfad_Suchen.Size = New System.Drawing.Size(26, 24)
-        Me.Quell_Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.Quell_Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.Quell_Pfad_Suchen.EvrovanClickOnEnter = False
         Me.Quell_Pfad_Suchen.EvrovanImageKey = "Suchen"
         Me.Quell_Pfad_Suchen.TabIndex = 66
@@ -163,7 +163,7 @@ Partial Class Artikel_Export
         Me.BisBestSuchen.Location = New System.Drawing.Point(392, 46)
         Me.BisBestSuchen.Name = "BisBestSuchen"
         Me.BisBestSuchen.Size = New System.Drawing.Size(26, 24)
-        Me.BisBestSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.BisBestSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.BisBestSuchen.EvrovanClickOnEnter = False
         Me.BisBestSuchen.EvrovanImageKey = "DropDown"
         Me.BisBestSuchen.TabIndex = 72
@@ -175,7 +175,7 @@ Partial Class Artikel_Export
         Me.VonBestSuchen.Location = New System.Drawing.Point(232, 46)
         Me.VonBestSuchen.Name = "VonBestSuchen"
         Me.VonBestSuchen.Size = New System.Drawing.Size(26, 24)
-        Me.VonBestSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.VonBestSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.VonBestSuchen.EvrovanClickOnEnter = False
         Me.VonBestSuchen.EvrovanImageKey = "DropDown"
         Me.VonBestSuchen.TabIndex = 71
@@ -191,7 +191,7 @@ Partial Class Artikel_Export
         Me.Bis.EvrovanDataBoundProzentBox = False
         Me.Bis.EvrovanFormatEnabled = False
         Me.Bis.EvrovanFormatString = "#,##0.00"
-        Me.Bis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Null
+        Me.Bis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.Bis.EvrovanOnFocusCursorOnTextEnd = False
         Me.Bis.EvrovanOnFocusTextSelected = False
         Me.Bis.EvrovanProzentAusgabeAktivieren = False
@@ -208,7 +208,7 @@ Partial Class Artikel_Export
         Me.Von.EvrovanDataBoundProzentBox = False
         Me.Von.EvrovanFormatEnabled = False
         Me.Von.EvrovanFormatString = "#,##0.00"
-        Me.Von.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Null
+        Me.Von.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.Von.EvrovanOnFocusCursorOnTextEnd = False
         Me.Von.EvrovanOnFocusTextSelected = False
         Me.Von.EvrovanProzentAusgabeAktivieren = False
@@ -369,7 +369,7 @@ Partial Class Artikel_Export
         Me.VorZeile3.EvrovanDataBoundProzentBox = False
         Me.VorZeile3.EvrovanFormatEnabled = False
         Me.VorZeile3.EvrovanFormatString = "#,##0.00"
-        Me.VorZeile3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Null
+        Me.VorZeile3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.VorZeile3.EvrovanOnFocusCursorOnTextEnd = False
         Me.VorZeile3.EvrovanOnFocusTextSelected = False
         Me.VorZeile3.EvrovanProzentAusgabeAktivieren = False
@@ -394,7 +394,7 @@ Partial Class Artikel_Export
         Me.VorZeile2.EvrovanDataBoundProzentBox = False
         Me.VorZeile2.EvrovanFormatEnabled = False
         Me.VorZeile2.EvrovanFormatString = "#,##0.00"
-        Me.VorZeile2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Null
+        Me.VorZeile2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.VorZeile2.EvrovanOnFocusCursorOnTextEnd = False
         Me.VorZeile2.EvrovanOnFocusTextSelected = False
         Me.VorZeile2.EvrovanProzentAusgabeAktivieren = False
@@ -419,7 +419,7 @@ Partial Class Artikel_Export
         Me.VorZeile1.EvrovanDataBoundProzentBox = False
         Me.VorZeile1.EvrovanFormatEnabled = False
         Me.VorZeile1.EvrovanFormatString = "#,##0.00"
-        Me.VorZeile1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Null
+        Me.VorZeile1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.VorZeile1.EvrovanOnFocusCursorOnTextEnd = False
         Me.VorZeile1.EvrovanOnFocusTextSelected = False
         Me.VorZeile1.EvrovanProzentAusgabeAktivieren = False
@@ -527,7 +527,7 @@ Partial Class Artikel_Export
         Me.Bis_Exp.EvrovanDataBoundProzentBox = False
         Me.Bis_Exp.EvrovanFormatEnabled = False
         Me.Bis_Exp.EvrovanFormatString = "#,##0.00"
-        Me.Bis_Exp.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Null
+        Me.Bis_Exp.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.Bis_Exp.EvrovanOnFocusCursorOnTextEnd = False
         Me.Bis_Exp.EvrovanOnFocusTextSelected = False
         Me.Bis_Exp.EvrovanProzentAusgabeAktivieren = False
@@ -540,7 +540,7 @@ Partial Class Artikel_Export
         Me.BisBestSuchen_Exp.Location = New System.Drawing.Point(388, 45)
         Me.BisBestSuchen_Exp.Name = "BisBestSuchen_Exp"
         Me.BisBestSuchen_Exp.Size = New System.Drawing.Size(26, 24)
-        Me.BisBestSuchen_Exp.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.BisBestSuchen_Exp.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.BisBestSuchen_Exp.EvrovanClickOnEnter = False
         Me.BisBestSuchen_Exp.EvrovanImageKey = "DropDown"
         Me.BisBestSuchen_Exp.TabIndex = 72
@@ -565,7 +565,7 @@ Partial Class Artikel_Export
         Me.Von_Exp.EvrovanDataBoundProzentBox = False
         Me.Von_Exp.EvrovanFormatEnabled = False
         Me.Von_Exp.EvrovanFormatString = "#,##0.00"
-        Me.Von_Exp.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Null
+        Me.Von_Exp.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.Von_Exp.EvrovanOnFocusCursorOnTextEnd = False
         Me.Von_Exp.EvrovanOnFocusTextSelected = False
         Me.Von_Exp.EvrovanProzentAusgabeAktivieren = False
@@ -578,7 +578,7 @@ Partial Class Artikel_Export
         Me.VonBestSuchen_Exp.Location = New System.Drawing.Point(228, 45)
         Me.VonBestSuchen_Exp.Name = "VonBestSuchen_Exp"
         Me.VonBestSuchen_Exp.Size = New System.Drawing.Size(26, 24)
-        Me.VonBestSuchen_Exp.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.VonBestSuchen_Exp.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.VonBestSuchen_Exp.EvrovanClickOnEnter = False
         Me.VonBestSuchen_Exp.EvrovanImageKey = "DropDown"
         Me.VonBestSuchen_Exp.TabIndex = 71
@@ -608,7 +608,7 @@ Partial Class Artikel_Export
         Me.ExportLöschen.Location = New System.Drawing.Point(35, 339)
         Me.ExportLöschen.Name = "ExportLöschen"
         Me.ExportLöschen.Size = New System.Drawing.Size(26, 24)
-        Me.ExportLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.ExportLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.ExportLöschen.EvrovanClickOnEnter = False
         Me.ExportLöschen.EvrovanImageKey = "Minus"
         Me.ExportLöschen.TabIndex = 24
@@ -621,7 +621,7 @@ Partial Class Artikel_Export
         Me.ExportDazu.Location = New System.Drawing.Point(3, 339)
         Me.ExportDazu.Name = "ExportDazu"
         Me.ExportDazu.Size = New System.Drawing.Size(26, 24)
-        Me.ExportDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.ExportDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.ExportDazu.EvrovanClickOnEnter = False
         Me.ExportDazu.EvrovanImageKey = "Plus"
         Me.ExportDazu.TabIndex = 22
@@ -633,7 +633,7 @@ Partial Class Artikel_Export
         Me.ExportDazu_a.Location = New System.Drawing.Point(3, 339)
         Me.ExportDazu_a.Name = "ExportDazu_a"
         Me.ExportDazu_a.Size = New System.Drawing.Size(26, 24)
-        Me.ExportDazu_a.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.ExportDazu_a.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.ExportDazu_a.EvrovanClickOnEnter = False
         Me.ExportDazu_a.EvrovanImageKey = ""
         Me.ExportDazu_a.TabIndex = 23
@@ -650,7 +650,7 @@ Partial Class Artikel_Export
         Me.grdArtikelFelder.EvrovanDGVColsNotInvisible = Nothing
         Me.grdArtikelFelder.EvrovanDGVEditColumns = Nothing
         Me.grdArtikelFelder.EvrovanDGVRegistryKey = ""
-        Me.grdArtikelFelder.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.alleEinstellungen
+        Me.grdArtikelFelder.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdArtikelFelder.TabIndex = 0
         '
         'EvrovanSplitContainer1
@@ -674,7 +674,7 @@ Partial Class Artikel_Export
         Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = "splitArtikel_Datanorm_Export"
-        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.alleEinstellungen
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.EvrovanSplitContainer1.EvrovanSplitterLineEnabled = True
         Me.EvrovanSplitContainer1.TabIndex = 75
         '

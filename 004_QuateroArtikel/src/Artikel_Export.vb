@@ -125,20 +125,20 @@ Public Class Artikel_Export
         ' A supplier row must be selected. The minute file uses the HKZ of the grid row, while
         ' Datanorm and CSV exports use m_Hkz.
         If UtilString.IsStringLeer(m_grdHändler.SelectedRows(0).Cells("HKZ").Value) Then
-            EvrovanMsgBox.Show("Bitte Händler aus Liste auswählen", EvrovanMsgBoxStyle.OK)
+            EvrovanMsgBox.Show("Bitte Händler aus Liste auswählen", EvrovanMsgBoxStyle.ButtonOKOnly)
             m_grdHändler.Focus()
             Exit Sub
         End If
 
         If UtilString.IsStringLeer(Quell_DatanormPfad.Text) Then
-            EvrovanMsgBox.Show("Bitte geben Sie einen gültigen Dateinamen an, z.B. C:\Quatero\lohn.txt", EvrovanMsgBoxStyle.OK)
+            EvrovanMsgBox.Show("Bitte geben Sie einen gültigen Dateinamen an, z.B. C:\Quatero\lohn.txt", EvrovanMsgBoxStyle.ButtonOKOnly)
             Quell_DatanormPfad.Focus()
             Exit Sub
         End If
 
         ' A zero factor is refused. The designer default is 1, stepping in 0.10.
         If UtilDouble.NZ(Faktor.Value, 0) = 0 Then
-            EvrovanMsgBox.Show("Bitte geben Sie einen gültigen Faktor an, z.B. 1,5", EvrovanMsgBoxStyle.OK)
+            EvrovanMsgBox.Show("Bitte geben Sie einen gültigen Faktor an, z.B. 1,5", EvrovanMsgBoxStyle.ButtonOKOnly)
             Faktor.Focus()
             Exit Sub
         End If
@@ -153,7 +153,7 @@ Public Class Artikel_Export
     End Sub
     Private Sub DatanormdateiErstellen()
         If UtilString.IsStringLeer(Quell_DatanormPfad.Text) Then
-            EvrovanMsgBox.Show("Es wurde kein Dateiname angegeben", EvrovanMsgBoxStyle.OK)
+            EvrovanMsgBox.Show("Es wurde kein Dateiname angegeben", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 
@@ -177,8 +177,8 @@ Public Class Artikel_Export
     Private Sub Start_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start.Click
         ' The permission check comes before the file dialog, so unauthorised users are never asked
         ' for a folder.
-        If ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.ArtikelBearbeiten) = False Then
-            EvrovanMsgBox.Show("Sie haben nicht die Berechtigung um Artikel zu bearbeiten", EvrovanMsgBoxStyle.OK)
+        If ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Artikel_Bearbeiten) = False Then
+            EvrovanMsgBox.Show("Sie haben nicht die Berechtigung um Artikel zu bearbeiten", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 
@@ -187,7 +187,7 @@ Public Class Artikel_Export
         If UtilString.IsStringLeer(Quell_DatanormPfad.Text) Then
             Dateinamebestimmen()
             If UtilString.IsStringLeer(Quell_DatanormPfad.Text) Then
-                EvrovanMsgBox.Show("Es wurde kein Dateiname angegeben", EvrovanMsgBoxStyle.OK)
+                EvrovanMsgBox.Show("Es wurde kein Dateiname angegeben", EvrovanMsgBoxStyle.ButtonOKOnly)
                 Exit Sub
             End If
         End If
@@ -328,14 +328,14 @@ Public Class Artikel_Export
 
         Bez = EvrovanEingabeBox.Show("Exportbezeichnung", "Bitte Wert eingeben", "")
         If UtilString.IsStringLeer(Bez) Then
-            EvrovanMsgBox.Show("Es wurde keine Bezeichnung angegeben", EvrovanMsgBoxStyle.OK)
+            EvrovanMsgBox.Show("Es wurde keine Bezeichnung angegeben", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 
         ' Names must be unique because the new header's Nummer is read back by Bezeichnung right
         ' after the insert.
         If UtilString.IsStringLeer(Artikel_SqlConnector.SqlConnector.DLookUp("Bezeichnung", "Artikel_ExportKopf", "Bezeichnung='" & Replace(Bez, "'", "''") & "'")) = False Then
-            EvrovanMsgBox.Show("Die von Ihnen eingegebene Bezeichnung ist schon vorhanden", EvrovanMsgBoxStyle.OK)
+            EvrovanMsgBox.Show("Die von Ihnen eingegebene Bezeichnung ist schon vorhanden", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 
@@ -386,11 +386,11 @@ Public Class Artikel_Export
         Dim ExportNummer As Integer = UtilInt.NZ(ExportWahl.SelectedValue)
 
         If UtilInt.NumLeer(ExportNummer) Then
-            EvrovanMsgBox.Show("Es wurde kein Export gewählt", EvrovanMsgBoxStyle.OK)
+            EvrovanMsgBox.Show("Es wurde kein Export gewählt", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 
-        If EvrovanMsgBox.Show("Möchten Sie den aktulllen Export löschen", EvrovanMsgBoxStyle.JaNein, "Export löschen", "nicht löschen", "Löschen") = EvrovanMsgBoxResult.Löschen Then
+        If EvrovanMsgBox.Show("Möchten Sie den aktulllen Export löschen", EvrovanMsgBoxStyle.ButtonYesNo, "Export löschen", "nicht löschen", "Löschen") = EvrovanMsgBoxResult.EvrovanYes Then
             ' The header and its fields are removed by two separate statements.
             Artikel_SqlConnector.SqlConnector.RunSql("DELETE FROM Artikel_ExportKopf WHERE Nummer=" & ExportNummer)
             Artikel_SqlConnector.SqlConnector.RunSql("DELETE FROM Artikel_ExportFelder WHERE ExportNummer=" & ExportNummer)

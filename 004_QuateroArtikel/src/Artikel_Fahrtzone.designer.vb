@@ -66,7 +66,7 @@ Partial Class Artikel_Fahrtzone
         Me.HauptContainer.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.HauptContainer.EvrovanSCPanel2MinSize = 25
         Me.HauptContainer.EvrovanSCSplitterRegistryKey = "ArtikelFahrtzone_Splitter"
-        Me.HauptContainer.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.IniFile
+        Me.HauptContainer.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.HauptContainer.TabIndex = 0
         '
         'lblFahrtzone
@@ -85,7 +85,7 @@ Partial Class Artikel_Fahrtzone
         Me.FahrtzonePlus.Location = New System.Drawing.Point(15, 430)
         Me.FahrtzonePlus.Name = "FahrtzonePlus"
         Me.FahrtzonePlus.Size = New System.Drawing.Size(26, 24)
-        Me.FahrtzonePlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.FahrtzonePlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.FahrtzonePlus.EvrovanClickOnEnter = False
         Me.FahrtzonePlus.EvrovanImageKey = "Plus"
         Me.FahrtzonePlus.TabIndex = 2
@@ -107,7 +107,7 @@ Partial Class Artikel_Fahrtzone
         Me.grdFahrtzone.EvrovanDGVColsNotInvisible = Nothing
         Me.grdFahrtzone.EvrovanDGVEditColumns = Nothing
         Me.grdFahrtzone.EvrovanDGVRegistryKey = ""
-        Me.grdFahrtzone.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdFahrtzone.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdFahrtzone.TabIndex = 0
         '
         'FahrtzonePlus_a
@@ -116,7 +116,7 @@ Partial Class Artikel_Fahrtzone
         Me.FahrtzonePlus_a.Location = New System.Drawing.Point(14, 430)
         Me.FahrtzonePlus_a.Name = "FahrtzonePlus_a"
         Me.FahrtzonePlus_a.Size = New System.Drawing.Size(26, 24)
-        Me.FahrtzonePlus_a.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.FahrtzonePlus_a.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.FahrtzonePlus_a.EvrovanClickOnEnter = False
         Me.FahrtzonePlus_a.EvrovanImageKey = ""
         Me.FahrtzonePlus_a.TabIndex = 4
@@ -130,7 +130,7 @@ Partial Class Artikel_Fahrtzone
         Me.ArtikelMinus.Location = New System.Drawing.Point(35, 430)
         Me.ArtikelMinus.Name = "ArtikelMinus"
         Me.ArtikelMinus.Size = New System.Drawing.Size(26, 24)
-        Me.ArtikelMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.ArtikelMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.ArtikelMinus.EvrovanClickOnEnter = False
         Me.ArtikelMinus.EvrovanImageKey = "Minus"
         Me.ArtikelMinus.TabIndex = 5
@@ -153,7 +153,7 @@ Partial Class Artikel_Fahrtzone
         Me.ArtikelPlus.Location = New System.Drawing.Point(3, 430)
         Me.ArtikelPlus.Name = "ArtikelPlus"
         Me.ArtikelPlus.Size = New System.Drawing.Size(26, 24)
-        Me.ArtikelPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.ArtikelPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.ArtikelPlus.EvrovanClickOnEnter = False
         Me.ArtikelPlus.EvrovanImageKey = "Plus"
         Me.ArtikelPlus.TabIndex = 1
@@ -175,7 +175,7 @@ Partial Class Artikel_Fahrtzone
         Me.grdFahrtElemente.EvrovanDGVColsNotInvisible = Nothing
         Me.grdFahrtElemente.EvrovanDGVEditColumns = Nothing
         Me.grdFahrtElemente.EvrovanDGVRegistryKey = ""
-        Me.grdFahrtElemente.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdFahrtElemente.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdFahrtElemente.TabIndex = 1
         '
         'ArtikelPlus_a
@@ -184,7 +184,7 @@ Partial Class Artikel_Fahrtzone
         Me.ArtikelPlus_a.Location = New System.Drawing.Point(3, 430)
         Me.ArtikelPlus_a.Name = "ArtikelPlus_a"
         Me.ArtikelPlus_a.Size = New System.Drawing.Size(26, 24)
-        Me.ArtikelPlus_a.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.ArtikelPlus_a.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.ArtikelPlus_a.EvrovanClickOnEnter = False
         Me.ArtikelPlus_a.EvrovanImageKey = ""
         Me.ArtikelPlus_a.TabIndex = 5
@@ -200,7 +200,7 @@ Partial Class Artikel_Fahrtzone
         Me.EvrovanFormAutoBackColorEnabled = False
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = -28
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.None
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.HauptContainer.Panel1.ResumeLayout(False)
         Me.HauptContainer.Panel1.PerformLayout()
         Me.HauptContainer.Panel2.ResumeLayout(False)

@@ -76,7 +76,7 @@ Public Class Artikel_Fahrtzone
         ' A new zone row not yet saved has no Nummer and is not deleted.
         If UtilString.IsStringLeer(grdFahrtzone.SelectedRows(0).Cells("Nummer").Value) = False Then
             nummer = CStr(grdFahrtzone.SelectedRows(0).Cells("Nummer").Value)
-            If EvrovanMsgBox.Show("Möchten Sie die ausgewählte Fahrtzone löschen", EvrovanMsgBoxStyle.YesNo, "löschen", "nicht löschen", "Fahrtzone") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Möchten Sie die ausgewählte Fahrtzone löschen", EvrovanMsgBoxStyle.ButtonYesNo, "löschen", "nicht löschen", "Fahrtzone") = EvrovanMsgBoxResult.EvrovanYes Then
                 ' The zone is deleted first, then its elements. The grid below is reloaded even
                 ' when the user declines.
                 Artikel_SqlConnector.SqlConnector.RunSql("DELETE FROM Fahrtzone WHERE Nummer='" & nummer & "'")
@@ -146,7 +146,7 @@ Public Class Artikel_Fahrtzone
             If UtilInt.NumLeer(grdFahrtElemente.SelectedRows(0).Cells("KopfNummer").Value) = False Then
                 kopfnummer = CInt(grdFahrtElemente.SelectedRows(0).Cells("KopfNummer").Value)
                 lfdnr = CLng(grdFahrtElemente.SelectedRows(0).Cells("LfdNr").Value)
-                If EvrovanMsgBox.Show("Möchten Sie den ausgewählten Artikel aus der Fahrtzone löschen", EvrovanMsgBoxStyle.YesNo, "löschen", "nicht löschen", "Artikel") = EvrovanMsgBoxResult.Yes Then
+                If EvrovanMsgBox.Show("Möchten Sie den ausgewählten Artikel aus der Fahrtzone löschen", EvrovanMsgBoxStyle.ButtonYesNo, "löschen", "nicht löschen", "Artikel") = EvrovanMsgBoxResult.EvrovanYes Then
                     Artikel_SqlConnector.SqlConnector.RunSql("DELETE FROM Fahrtzone_Elemente WHERE KopfNummer=" & kopfnummer & " AND LfdNr=" & lfdnr)
                 End If
                 ' Reloaded even when the user declines.

@@ -82,7 +82,7 @@ Partial Public Class Artikel_Finder
         ' The chained constructor resets m_AufrufHKZ and m_AufrufBestellNr to "", so the caller's
         ' values must be assigned after it.
         Me.New(MaskenModus)
-        m_Anzeigeart = Daten.ArtikelSuche.AnzeigeArtArtikel.Alle
+        m_Anzeigeart = Daten.ArtikelSuche.AnzeigeArtArtikel.AuchGelöschte
         m_AufrufHKZ = Hkz
         m_AufrufBestellNr = BestellNummer
         Call InitSuche()
@@ -93,7 +93,7 @@ Partial Public Class Artikel_Finder
         ' The form name becomes the mode's enum name, for example "Finder_Dialog".
         Me.Name = System.Enum.GetName(GetType(ArtikelMaskenModus), MaskenModus)
 
-        m_Anzeigeart = Daten.ArtikelSuche.AnzeigeArtArtikel.Alle
+        m_Anzeigeart = Daten.ArtikelSuche.AnzeigeArtArtikel.AuchGelöschte
         m_OKCallBack = OKCallBack
         Call InitSuche()
     End Sub

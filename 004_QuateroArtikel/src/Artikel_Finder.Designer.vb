@@ -169,7 +169,7 @@ Partial Class Artikel_Finder
         Me.SplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.SplitContainer1.EvrovanSCPanel2MinSize = 25
         Me.SplitContainer1.EvrovanSCSplitterRegistryKey = "ArtikelFinderGrid"
-        Me.SplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.All
+        Me.SplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.SplitContainer1.EvrovanSplitterLineEnabled = True
         Me.SplitContainer1.TabIndex = 14
         '
@@ -225,7 +225,7 @@ Partial Class Artikel_Finder
         Me.grdLager.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn25)
         Me.grdLager.EvrovanDGVEditColumns = Nothing
         Me.grdLager.EvrovanDGVRegistryKey = "Artikel_Finder_LagerGrid"
-        Me.grdLager.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.All
+        Me.grdLager.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdLager.EvrovanDGVStyle = True
         Me.grdLager.TabIndex = 26
         Me.grdLager.Visible = False
@@ -411,7 +411,7 @@ Partial Class Artikel_Finder
         Me.HändlerDazu.Location = New System.Drawing.Point(5, 667)
         Me.HändlerDazu.Name = "HändlerDazu"
         Me.HändlerDazu.Size = New System.Drawing.Size(26, 24)
-        Me.HändlerDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.HändlerDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.HändlerDazu.EvrovanClickOnEnter = False
         Me.HändlerDazu.EvrovanImageKey = "Plus"
         Me.HändlerDazu.TabIndex = 8
@@ -451,7 +451,7 @@ Partial Class Artikel_Finder
         Me.spltSuchen.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.spltSuchen.EvrovanSCPanel2MinSize = 25
         Me.spltSuchen.EvrovanSCSplitterRegistryKey = "Artikel_Finder_Splt_Suchen"
-        Me.spltSuchen.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.All
+        Me.spltSuchen.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.spltSuchen.EvrovanSplitterLineEnabled = True
         Me.spltSuchen.TabIndex = 26
         '
@@ -484,7 +484,7 @@ Partial Class Artikel_Finder
         Me.VollTextSuchbegriff.EvrovanDataBoundProzentBox = False
         Me.VollTextSuchbegriff.EvrovanFormatEnabled = False
         Me.VollTextSuchbegriff.EvrovanFormatString = "#,##0.00"
-        Me.VollTextSuchbegriff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimal
+        Me.VollTextSuchbegriff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.VollTextSuchbegriff.EvrovanOnFocusCursorOnTextEnd = False
         Me.VollTextSuchbegriff.EvrovanOnFocusTextSelected = True
         Me.VollTextSuchbegriff.EvrovanProzentAusgabeAktivieren = False
@@ -504,7 +504,7 @@ Partial Class Artikel_Finder
         Me.btnFilter.Location = New System.Drawing.Point(336, 3)
         Me.btnFilter.Name = "btnFilter"
         Me.btnFilter.Size = New System.Drawing.Size(30, 41)
-        Me.btnFilter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.PictureOnly
+        Me.btnFilter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnFilter.EvrovanClickOnEnter = True
         Me.btnFilter.EvrovanImageKey = "Filter"
         Me.btnFilter.TabIndex = 26
@@ -642,7 +642,7 @@ Partial Class Artikel_Finder
         Me.grdArtikel.EvrovanDGVEditColumns = Nothing
         Me.grdArtikel.EvrovanDGVEnableFilter = True
         Me.grdArtikel.EvrovanDGVRegistryKey = "Artikel_Finder_grdArtikel"
-        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.All
+        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdArtikel.TabIndex = 7
         '
         'Ausrichtung
@@ -664,7 +664,7 @@ Partial Class Artikel_Finder
         Me.Abbrechen.Location = New System.Drawing.Point(262, 644)
         Me.Abbrechen.Name = "Abbrechen"
         Me.Abbrechen.Size = New System.Drawing.Size(105, 32)
-        Me.Abbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Extra
+        Me.Abbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.Abbrechen.EvrovanClickOnEnter = False
         Me.Abbrechen.EvrovanImageKey = ""
         Me.Abbrechen.TabIndex = 19
@@ -686,7 +686,7 @@ Partial Class Artikel_Finder
         Me.SuchBegriff.EvrovanDataBoundProzentBox = False
         Me.SuchBegriff.EvrovanFormatEnabled = False
         Me.SuchBegriff.EvrovanFormatString = "#,##0.00"
-        Me.SuchBegriff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimal
+        Me.SuchBegriff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.SuchBegriff.EvrovanOnFocusCursorOnTextEnd = False
         Me.SuchBegriff.EvrovanOnFocusTextSelected = True
         Me.SuchBegriff.EvrovanProzentAusgabeAktivieren = False
@@ -704,7 +704,7 @@ Partial Class Artikel_Finder
         Me.ArtikelDazu.Location = New System.Drawing.Point(3, 653)
         Me.ArtikelDazu.Name = "ArtikelDazu"
         Me.ArtikelDazu.Size = New System.Drawing.Size(26, 24)
-        Me.ArtikelDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.ArtikelDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.ArtikelDazu.EvrovanClickOnEnter = False
         Me.ArtikelDazu.EvrovanImageKey = "Plus"
         Me.ArtikelDazu.TabIndex = 13
@@ -718,7 +718,7 @@ Partial Class Artikel_Finder
         Me.btnSuchenZurück.Location = New System.Drawing.Point(298, 3)
         Me.btnSuchenZurück.Name = "btnSuchenZurück"
         Me.btnSuchenZurück.Size = New System.Drawing.Size(32, 41)
-        Me.btnSuchenZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.PictureOnly
+        Me.btnSuchenZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSuchenZurück.EvrovanClickOnEnter = True
         Me.btnSuchenZurück.EvrovanImageKey = "SuchenZurueck"
         Me.btnSuchenZurück.TabIndex = 24
@@ -743,7 +743,7 @@ Partial Class Artikel_Finder
         Me.btnSuchen.Location = New System.Drawing.Point(260, 3)
         Me.btnSuchen.Name = "btnSuchen"
         Me.btnSuchen.Size = New System.Drawing.Size(32, 41)
-        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.PictureOnly
+        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSuchen.EvrovanClickOnEnter = True
         Me.btnSuchen.EvrovanImageKey = "SuchenWeiter"
         Me.btnSuchen.TabIndex = 23
@@ -758,7 +758,7 @@ Partial Class Artikel_Finder
         Me.OK.Location = New System.Drawing.Point(151, 645)
         Me.OK.Name = "OK"
         Me.OK.Size = New System.Drawing.Size(105, 32)
-        Me.OK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Extra
+        Me.OK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.OK.EvrovanClickOnEnter = False
         Me.OK.EvrovanImageKey = ""
         Me.OK.TabIndex = 18
@@ -809,7 +809,7 @@ Partial Class Artikel_Finder
         Me.ArtikelDazu_a.Location = New System.Drawing.Point(3, 653)
         Me.ArtikelDazu_a.Name = "ArtikelDazu_a"
         Me.ArtikelDazu_a.Size = New System.Drawing.Size(26, 24)
-        Me.ArtikelDazu_a.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.ArtikelDazu_a.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.ArtikelDazu_a.EvrovanClickOnEnter = False
         Me.ArtikelDazu_a.EvrovanImageKey = ""
         Me.ArtikelDazu_a.TabIndex = 21
@@ -871,7 +871,7 @@ Partial Class Artikel_Finder
         Me.btnFilterLöschen.Location = New System.Drawing.Point(6, 544)
         Me.btnFilterLöschen.Name = "btnFilterLöschen"
         Me.btnFilterLöschen.Size = New System.Drawing.Size(80, 24)
-        Me.btnFilterLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.PictureOnly
+        Me.btnFilterLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnFilterLöschen.EvrovanClickOnEnter = False
         Me.btnFilterLöschen.EvrovanImageKey = ""
         Me.btnFilterLöschen.TabIndex = 98
@@ -940,7 +940,7 @@ Partial Class Artikel_Finder
         Me.EkBis_Filter.EvrovanDataBoundProzentBox = False
         Me.EkBis_Filter.EvrovanFormatEnabled = True
         Me.EkBis_Filter.EvrovanFormatString = "#,##0.00"
-        Me.EkBis_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimal
+        Me.EkBis_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.EkBis_Filter.EvrovanOnFocusCursorOnTextEnd = False
         Me.EkBis_Filter.EvrovanOnFocusTextSelected = False
         Me.EkBis_Filter.EvrovanProzentAusgabeAktivieren = False
@@ -958,7 +958,7 @@ Partial Class Artikel_Finder
         Me.EKVon_Filter.EvrovanDataBoundProzentBox = False
         Me.EKVon_Filter.EvrovanFormatEnabled = True
         Me.EKVon_Filter.EvrovanFormatString = "#,##0.00"
-        Me.EKVon_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimal
+        Me.EKVon_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.EKVon_Filter.EvrovanOnFocusCursorOnTextEnd = False
         Me.EKVon_Filter.EvrovanOnFocusTextSelected = False
         Me.EKVon_Filter.EvrovanProzentAusgabeAktivieren = False
@@ -998,7 +998,7 @@ Partial Class Artikel_Finder
         Me.ArtikelNummer_Filter.EvrovanDataBoundProzentBox = False
         Me.ArtikelNummer_Filter.EvrovanFormatEnabled = False
         Me.ArtikelNummer_Filter.EvrovanFormatString = ""
-        Me.ArtikelNummer_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimal
+        Me.ArtikelNummer_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.ArtikelNummer_Filter.EvrovanOnFocusCursorOnTextEnd = False
         Me.ArtikelNummer_Filter.EvrovanOnFocusTextSelected = False
         Me.ArtikelNummer_Filter.EvrovanProzentAusgabeAktivieren = False
@@ -1027,7 +1027,7 @@ Partial Class Artikel_Finder
         Me.Matchcode_Filter.EvrovanDataBoundProzentBox = False
         Me.Matchcode_Filter.EvrovanFormatEnabled = False
         Me.Matchcode_Filter.EvrovanFormatString = ""
-        Me.Matchcode_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimal
+        Me.Matchcode_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Matchcode_Filter.EvrovanOnFocusCursorOnTextEnd = False
         Me.Matchcode_Filter.EvrovanOnFocusTextSelected = False
         Me.Matchcode_Filter.EvrovanProzentAusgabeAktivieren = False
@@ -1056,7 +1056,7 @@ Partial Class Artikel_Finder
         Me.Bestellnummer_Filter.EvrovanDataBoundProzentBox = False
         Me.Bestellnummer_Filter.EvrovanFormatEnabled = False
         Me.Bestellnummer_Filter.EvrovanFormatString = ""
-        Me.Bestellnummer_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimal
+        Me.Bestellnummer_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Bestellnummer_Filter.EvrovanOnFocusCursorOnTextEnd = False
         Me.Bestellnummer_Filter.EvrovanOnFocusTextSelected = False
         Me.Bestellnummer_Filter.EvrovanProzentAusgabeAktivieren = False
@@ -1085,7 +1085,7 @@ Partial Class Artikel_Finder
         Me.Kurztext_Filter.EvrovanDataBoundProzentBox = False
         Me.Kurztext_Filter.EvrovanFormatEnabled = False
         Me.Kurztext_Filter.EvrovanFormatString = ""
-        Me.Kurztext_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimal
+        Me.Kurztext_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Kurztext_Filter.EvrovanOnFocusCursorOnTextEnd = False
         Me.Kurztext_Filter.EvrovanOnFocusTextSelected = False
         Me.Kurztext_Filter.EvrovanProzentAusgabeAktivieren = False
@@ -1114,7 +1114,7 @@ Partial Class Artikel_Finder
         Me.PreisBis_Filter.EvrovanDataBoundProzentBox = False
         Me.PreisBis_Filter.EvrovanFormatEnabled = True
         Me.PreisBis_Filter.EvrovanFormatString = "#,##0.00"
-        Me.PreisBis_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimal
+        Me.PreisBis_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.PreisBis_Filter.EvrovanOnFocusCursorOnTextEnd = False
         Me.PreisBis_Filter.EvrovanOnFocusTextSelected = False
         Me.PreisBis_Filter.EvrovanProzentAusgabeAktivieren = False
@@ -1132,7 +1132,7 @@ Partial Class Artikel_Finder
         Me.PreisVon_Filter.EvrovanDataBoundProzentBox = False
         Me.PreisVon_Filter.EvrovanFormatEnabled = True
         Me.PreisVon_Filter.EvrovanFormatString = "#,##0.00"
-        Me.PreisVon_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimal
+        Me.PreisVon_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.PreisVon_Filter.EvrovanOnFocusCursorOnTextEnd = False
         Me.PreisVon_Filter.EvrovanOnFocusTextSelected = False
         Me.PreisVon_Filter.EvrovanProzentAusgabeAktivieren = False
@@ -1266,7 +1266,7 @@ Partial Class Artikel_Finder
         Me.HauptContainer.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.HauptContainer.EvrovanSCPanel2MinSize = 25
         Me.HauptContainer.EvrovanSCSplitterRegistryKey = "ArtikelFinderHaupt"
-        Me.HauptContainer.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.All
+        Me.HauptContainer.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.HauptContainer.EvrovanSplitterLineEnabled = True
         Me.HauptContainer.TabIndex = 16
         '
@@ -1474,7 +1474,7 @@ Partial Class Artikel_Finder
         Me.StatusZeile.EvrovanDataBoundProzentBox = False
         Me.StatusZeile.EvrovanFormatEnabled = False
         Me.StatusZeile.EvrovanFormatString = "#,##0.00"
-        Me.StatusZeile.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimal
+        Me.StatusZeile.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.StatusZeile.EvrovanOnFocusCursorOnTextEnd = False
         Me.StatusZeile.EvrovanOnFocusTextSelected = False
         Me.StatusZeile.EvrovanProzentAusgabeAktivieren = False
@@ -1499,8 +1499,8 @@ Partial Class Artikel_Finder
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = -265
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Arbeiten_mit_Artikeln_oder_Leistungen_Actions
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.[ohne]
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Artikel
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.Text = "Artikel Finder"
         Me.SplitContainer1.Panel1.ResumeLayout(False)
         Me.SplitContainer1.Panel1.PerformLayout()

@@ -129,7 +129,7 @@ Public Class Artikel_FormularControls
 
     End Sub
 
-    Public Sub Lager_ListenDruckSortierungSetzen(ByRef cbo As EvrovanComboBox, ByVal MitEingangsDatum As Boolean)
+    Public Sub Lager_ListenDruckSortierungSetzen(ByRef cbo As EvrovanComboBox, Optional ByVal MitEingangsDatum As Boolean = True)
 
         Dim ComboFeldnamen As String() = {"Nummer", "Sortierung"}
         Dim SortierungsMerkmale As Integer

@@ -455,7 +455,7 @@ End Class
 
         Public Shared Sub OpenArtikelDatanormForm(ByVal frm As System.Windows.Forms.Form)
             ' When the module is not licensed, nothing opens and no message is shown here.
-            If Basis.Registrierung.ModulFreigeschalten(Basis.Registrierung.Modul.FnArtikelDatenAustausch, True) Then
+            If Basis.Registrierung.ModulFreigeschalten(Basis.Registrierung.Modul.Datanorm, True) Then
                 If frmManagerArtikelDatanorm Is Nothing Then
                     frmManagerArtikelDatanorm = New Basis.Forms.FormManager(frm)
                 Else

@@ -175,28 +175,28 @@ Public Class Artikel_GridsManagen
             If VorgabenVerwalten.globalVorgaben.ArtikelSuchenMitBestellNr Then
                 ' Search fields are combined by addition, starting from zero. Each flag is added
                 ' at most once here, so the sum stays a valid combination.
-                SuchIndex += ArtikelSuche.SuchIndexe.Bestellnummer
+                SuchIndex += ArtikelSuche.SuchIndexe.cnstBestellNrSuche
             End If
             If VorgabenVerwalten.globalVorgaben.ArtikelSuchenMitArtikelNr Then
-                SuchIndex += ArtikelSuche.SuchIndexe.Artikelnummer
+                SuchIndex += ArtikelSuche.SuchIndexe.cnstArtikelNrSuche
             End If
             If VorgabenVerwalten.globalVorgaben.ArtikelSuchenMitMatchcode Then
-                SuchIndex += ArtikelSuche.SuchIndexe.Matchcode
+                SuchIndex += ArtikelSuche.SuchIndexe.cnstMatchcodeSuche
             End If
             If VorgabenVerwalten.globalVorgaben.ArtikelSuchenMitKurz1 Then
-                SuchIndex += ArtikelSuche.SuchIndexe.Kurz1
+                SuchIndex += ArtikelSuche.SuchIndexe.cnstText1Suche
             End If
             If VorgabenVerwalten.globalVorgaben.ArtikelSuchenMitKurz2 Then
-                SuchIndex += ArtikelSuche.SuchIndexe.Kurz2
+                SuchIndex += ArtikelSuche.SuchIndexe.cnstText2Suche
             End If
             If VorgabenVerwalten.globalVorgaben.ArtikelSuchenMitKurz3 Then
-                SuchIndex += ArtikelSuche.SuchIndexe.Kurz3
+                SuchIndex += ArtikelSuche.SuchIndexe.cnstText3Suche
             End If
             If VorgabenVerwalten.globalVorgaben.ArtikelSuchenMitAlternativNr Then
-                SuchIndex += ArtikelSuche.SuchIndexe.AlternativNummer
+                SuchIndex += ArtikelSuche.SuchIndexe.cnstAlternativeArtikelNr
             End If
             If VorgabenVerwalten.globalVorgaben.ArtikelSuchenMitEuroNr Then
-                SuchIndex += ArtikelSuche.SuchIndexe.EuroNummer
+                SuchIndex += ArtikelSuche.SuchIndexe.cnstEuroArtikelNr
             End If
         End Sub
 #End Region

@@ -153,7 +153,7 @@ Partial Public Class Artikel_Händler
                 DatenInFormAnzeigen()
             End If
 
-            MaskenModusSetzen(editierModus:=True)
+            MaskenModusSetzen(BearbeitenZulassen:=True)
 
             ' SHKConnectEintragen opens straight on the online accounts tab.
             If ÜbergabeArt = ArtikelHändlerStatus.SHKConnectEintragen Then

@@ -106,8 +106,8 @@ Partial Public Class Artikel_Händler
     Private Sub HändlerNameAnzeigen()
         If UtilInt.NumLeer(Me.KundenNummer.Text) = False Then
             ' The number is inserted unquoted, so it is used only when KundenNummer is not empty.
-            Me.AnzeigeName.Text = UtilString.NZ(SqlConnector.DLookUp("Suchname", "Adressen", "Nummer=" & Me.KundenNummer.Text & " AND Gruppe=" & AdrGruppe.Lieferanten), "")
-            Me.AdresseAnzeigen.Text = AdrConnect.GetAnschrift(AdrGruppe.Lieferanten, Me.KundenNummer.Text)
+            Me.AnzeigeName.Text = UtilString.NZ(SqlConnector.DLookUp("Suchname", "Adressen", "Nummer=" & Me.KundenNummer.Text & " AND Gruppe=" & AdrGruppe.Lieferant), "")
+            Me.AdresseAnzeigen.Text = AdrConnect.GetAnschrift(AdrGruppe.Lieferant, Me.KundenNummer.Text)
         Else
             Me.AnzeigeName.Text = ""
             Me.AdresseAnzeigen.Text = ""
@@ -213,8 +213,8 @@ Partial Public Class Artikel_Händler
         Kriteriumfeld = "Nummer='" & Replace(CopyNummer, "'", "''") & "'"
         If UtilDatenOperationen.DatenSätzeKopieren("Händler", Feld, KriteriumWert, Kriteriumfeld, Ausn) Then
             Dim AntwortitemEnum As Quatero.Basis.Forms.EvrovanMsgBoxResult
-            AntwortitemEnum = EvrovanMsgBox.show("Möchten Sie auch die Artikel des Händlers:" & CopyNummer & " auf den neuen Händler kopieren", Quatero.Basis.Forms.EvrovanMsgBoxStyle.YesNo, "Artikel kopieren", "nicht kopieren", "Händler", "kopieren")
-            If AntwortitemEnum = Quatero.Basis.Forms.EvrovanMsgBoxResult.Yes Then
+            AntwortitemEnum = EvrovanMsgBox.show("Möchten Sie auch die Artikel des Händlers:" & CopyNummer & " auf den neuen Händler kopieren", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Artikel kopieren", "nicht kopieren", "Händler", "kopieren")
+            If AntwortitemEnum = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
                 ' For articles, Zeitmarke and Nummer are excluded from the copy and HKZ takes the
                 ' new supplier number.
                 Ausn(0) = "Zeitmarke"
@@ -361,7 +361,7 @@ Partial Public Class Artikel_Händler
     Private Sub btnAdresseSuchen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdresseSuchen.Click
         Dim SuchAdr As Adresse
 
-        SuchAdr = Adresse.Suchen(AdrGruppe.Lieferanten)
+        SuchAdr = Adresse.Suchen(AdrGruppe.Lieferant)
         ' A cancelled search leaves the current address number unchanged.
         If SuchAdr Is Nothing = False Then
             Me.KundenNummer.Text = SuchAdr.Nummer
@@ -378,7 +378,7 @@ Partial Public Class Artikel_Händler
         firmenListe = New Datanorm_FirmenListe()
         firmenListe.Show()
 
-        EvrovanMsgBox.Show("Bitte wählen Sie die gewünschte Firma aus und ziehen diese dann mit der Maus (linke Maustaste gedrückt halten) in diesen Bildschirm - Drag & Drop.", Quatero.Basis.Forms.EvrovanMsgBoxStyle.OK, "", "", "Firmenliste", "Artikel_Händler", "Drag && Drop")
+        EvrovanMsgBox.Show("Bitte wählen Sie die gewünschte Firma aus und ziehen diese dann mit der Maus (linke Maustaste gedrückt halten) in diesen Bildschirm - Drag & Drop.", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly, "", "", "Firmenliste", "Artikel_Händler", "Drag && Drop")
     End Sub
 
     Private Sub WebFirmaDazu_Click(ByVal sender As Object, ByVal e As EventArgs) Handles WebFirmaDazu.Click

@@ -37,7 +37,7 @@ Partial Public Class Artikel_Händler
         If PassWortCheck(tbxPasswort, tbxPasswortWieder) = False Then
             Return False
         End If
-        If NumLeer(m_HändlerFirmenID) Then Return False
+        If Basis.Datentypen.UtilInt.NumLeer(m_HändlerFirmenID) Then Return False
         If IsStringLeer(grdWebFirmen.SelectedRows(0).Cells("colFirmenNummer").Value) Then
             EvrovanMsgBox.Show("Daten unvollständig - Firmennummer wurde nicht angegeben")
             Return False
@@ -58,8 +58,8 @@ Partial Public Class Artikel_Händler
 
         Dim rst As Boolean
         If Datanorm.OnlineZugangTesten(grdWebFirmen.SelectedRows(0).Cells("colFirmenNummer").Value, tbxDatanormKdNr.Text, tbxDatanormKdName.Text, pw, _
-                                       Datanorm.OnlineZungangsArt.DatanormZugang) = False Then
-            EvrovanMsgBox.Show("Test fehlgeschlagen - Es konnten keine Daten empfangen werden", Basis.Forms.EvrovanMsgBoxStyle.BasicMsg_StatusRot_ParameterFehler)
+                                       Datanorm.OnlineZungangsArt.Datanorm) = False Then
+            EvrovanMsgBox.Show("Test fehlgeschlagen - Es konnten keine Daten empfangen werden", Basis.Forms.EvrovanMsgBoxStyle.PictureCritical)
             rst = False
         Else
             EvrovanMsgBox.Show("Test erfolgreich - Datanormdateien können jetzt online abgerufen werden. Einstellungen werden gespeichert")
@@ -129,7 +129,7 @@ Partial Public Class Artikel_Händler
 
     Private Sub tbxFirmennummer_TextDurchEingabeGeaendert(sender As Object, e As EventArgs) Handles tbxFirmennummer.TextDurchEingabeGeaendert
         If IsStringLeer(tbxFirmennummer.Text) = False Then
-            If EvrovanMsgBox.Show("Möchten Sie eine neue WEB Firma hinzufügen", Basis.Forms.EvrovanMsgBoxStyle.Question_JaNein_EingabeEntfernen, "Neue Firma dazu", "Abbrechen", "Neue Web Firma konfigurieren") = Basis.Forms.EvrovanMsgBoxResult.Ja Then
+            If EvrovanMsgBox.Show("Möchten Sie eine neue WEB Firma hinzufügen", Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNoCustum, "Neue Firma dazu", "Abbrechen", "Neue Web Firma konfigurieren") = Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
                 WebDatenAnzeigeLöschen(False)
                 WebFirmenManuellAnlegen()
             Else
@@ -167,7 +167,7 @@ Partial Public Class Artikel_Händler
     End Sub
 
     Private Sub btnrtfWandeln_Click(sender As System.Object, e As System.EventArgs) Handles btnrtfWandeln.Click
-        If EvrovanMsgBox.Show("Alle eigenen Langtexte werden von RTF in das ANSI Format gewandelt (alle Händler)", Basis.Forms.EvrovanMsgBoxStyle.Question_JaNein_EingabeEntfernen, "RTF->ANSI", "Abbrechen") = Basis.Forms.EvrovanMsgBoxResult.Ja Then
+        If EvrovanMsgBox.Show("Alle eigenen Langtexte werden von RTF in das ANSI Format gewandelt (alle Händler)", Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNoCustum, "RTF->ANSI", "Abbrechen") = Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
             Dim anz As Integer
             Dim rst As SqlConnectResult
             Dim changed As Boolean
@@ -191,7 +191,7 @@ Partial Public Class Artikel_Händler
             ' convert writes nothing.
             If changed Then
                 rst.SaveChanges()
-                ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.I_Datanorm, "RTF->ANSI: " & anz.ToString & " Texte", Basis.ProgLog.Wichtigkeit.Info)
+                ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.Artikel, "RTF->ANSI: " & anz.ToString & " Texte", Basis.ProgLog.Wichtigkeit.unkritisch)
 
                 MsgBox("Es wurden " & anz.ToString & " Texte in ANSI Texte gewandelt", MsgBoxStyle.OkOnly Or MsgBoxStyle.Information, "Änderung erfolgreich")
             Else
@@ -205,7 +205,7 @@ Partial Public Class Artikel_Händler
     Private Sub btnMakros_Click(sender As System.Object, e As System.EventArgs) Handles btnMakros.Click
         ' The conversion is limited to the current dealer code m_Hkz, which is passed to the
         ' procedure.
-        If EvrovanMsgBox.Show("Achtung - diese Funktion speichert Ihre Makros (Händler:" & m_Hkz & ") als Unterartikel. Datensicherung empfohlen", Basis.Forms.EvrovanMsgBoxStyle.Question_JaNein_EingabeEntfernen, "Unterpositionen erstellen", "Abbrechen", "Makros -> Unterartikel") = Basis.Forms.EvrovanMsgBoxResult.Ja Then
+        If EvrovanMsgBox.Show("Achtung - diese Funktion speichert Ihre Makros (Händler:" & m_Hkz & ") als Unterartikel. Datensicherung empfohlen", Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNoCustum, "Unterpositionen erstellen", "Abbrechen", "Makros -> Unterartikel") = Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
             Dim sqlcmd As New SqlCommand
             ' 60 * 60 * 3 = 10800 seconds, so the procedure may run for up to three hours before
             ' the command times out.

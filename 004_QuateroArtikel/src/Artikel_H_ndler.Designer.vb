@@ -151,7 +151,7 @@ Partial Class Artikel_Händler
         Me.HauptContainer.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.HauptContainer.EvrovanSCPanel2MinSize = 25
         Me.HauptContainer.EvrovanSCSplitterRegistryKey = "Artikel_Händler_Splitter"
-        Me.HauptContainer.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.AlleGleich
+        Me.HauptContainer.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.HauptContainer.EvrovanSplitterLineEnabled = True
         Me.HauptContainer.TabIndex = 29
         '
@@ -162,7 +162,7 @@ Partial Class Artikel_Händler
         Me.HändlerDazu.Location = New System.Drawing.Point(3, 514)
         Me.HändlerDazu.Name = "HändlerDazu"
         Me.HändlerDazu.Size = New System.Drawing.Size(26, 24)
-        Me.HändlerDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.HändlerDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.HändlerDazu.EvrovanClickOnEnter = False
         Me.HändlerDazu.EvrovanImageKey = "Plus"
         Me.HändlerDazu.TabIndex = 32
@@ -216,7 +216,7 @@ Partial Class Artikel_Händler
         Me.btnAdresseSuchen.Location = New System.Drawing.Point(310, 166)
         Me.btnAdresseSuchen.Name = "btnAdresseSuchen"
         Me.btnAdresseSuchen.Size = New System.Drawing.Size(26, 24)
-        Me.btnAdresseSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnAdresseSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAdresseSuchen.EvrovanClickOnEnter = False
         Me.btnAdresseSuchen.EvrovanImageKey = "Suchen"
         Me.btnAdresseSuchen.TabIndex = 8
@@ -233,7 +233,7 @@ Partial Class Artikel_Händler
         Me.AdresseAnzeigen.EvrovanDataBoundProzentBox = False
         Me.AdresseAnzeigen.EvrovanFormatEnabled = False
         Me.AdresseAnzeigen.EvrovanFormatString = "#,##0.00"
-        Me.AdresseAnzeigen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardDouble
+        Me.AdresseAnzeigen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.AdresseAnzeigen.EvrovanOnFocusCursorOnTextEnd = False
         Me.AdresseAnzeigen.EvrovanOnFocusTextSelected = False
         Me.AdresseAnzeigen.EvrovanProzentAusgabeAktivieren = False
@@ -305,7 +305,7 @@ Partial Class Artikel_Händler
         Me.Sortierung.EvrovanDataBoundProzentBox = False
         Me.Sortierung.EvrovanFormatEnabled = False
         Me.Sortierung.EvrovanFormatString = "#,##0.00"
-        Me.Sortierung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardDouble
+        Me.Sortierung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Sortierung.EvrovanOnFocusCursorOnTextEnd = False
         Me.Sortierung.EvrovanOnFocusTextSelected = False
         Me.Sortierung.EvrovanProzentAusgabeAktivieren = False
@@ -323,7 +323,7 @@ Partial Class Artikel_Händler
         Me.NummerBeiUns.EvrovanDataBoundProzentBox = False
         Me.NummerBeiUns.EvrovanFormatEnabled = False
         Me.NummerBeiUns.EvrovanFormatString = "#,##0.00"
-        Me.NummerBeiUns.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardDouble
+        Me.NummerBeiUns.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.NummerBeiUns.EvrovanOnFocusCursorOnTextEnd = False
         Me.NummerBeiUns.EvrovanOnFocusTextSelected = False
         Me.NummerBeiUns.EvrovanProzentAusgabeAktivieren = False
@@ -341,7 +341,7 @@ Partial Class Artikel_Händler
         Me.NummerBeiLieferant.EvrovanDataBoundProzentBox = False
         Me.NummerBeiLieferant.EvrovanFormatEnabled = False
         Me.NummerBeiLieferant.EvrovanFormatString = "#,##0.00"
-        Me.NummerBeiLieferant.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardDouble
+        Me.NummerBeiLieferant.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.NummerBeiLieferant.EvrovanOnFocusCursorOnTextEnd = False
         Me.NummerBeiLieferant.EvrovanOnFocusTextSelected = False
         Me.NummerBeiLieferant.EvrovanProzentAusgabeAktivieren = False
@@ -359,7 +359,7 @@ Partial Class Artikel_Händler
         Me.AnzeigeName.EvrovanDataBoundProzentBox = False
         Me.AnzeigeName.EvrovanFormatEnabled = False
         Me.AnzeigeName.EvrovanFormatString = "#,##0.00"
-        Me.AnzeigeName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardDouble
+        Me.AnzeigeName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.AnzeigeName.EvrovanOnFocusCursorOnTextEnd = False
         Me.AnzeigeName.EvrovanOnFocusTextSelected = False
         Me.AnzeigeName.EvrovanProzentAusgabeAktivieren = False
@@ -377,7 +377,7 @@ Partial Class Artikel_Händler
         Me.HKZ_Name.EvrovanDataBoundProzentBox = False
         Me.HKZ_Name.EvrovanFormatEnabled = False
         Me.HKZ_Name.EvrovanFormatString = "#,##0.00"
-        Me.HKZ_Name.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardDouble
+        Me.HKZ_Name.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.HKZ_Name.EvrovanOnFocusCursorOnTextEnd = False
         Me.HKZ_Name.EvrovanOnFocusTextSelected = False
         Me.HKZ_Name.EvrovanProzentAusgabeAktivieren = False
@@ -396,7 +396,7 @@ Partial Class Artikel_Händler
         Me.Nummer.EvrovanDataBoundProzentBox = False
         Me.Nummer.EvrovanFormatEnabled = False
         Me.Nummer.EvrovanFormatString = "#,##0.00"
-        Me.Nummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardDouble
+        Me.Nummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Nummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.Nummer.EvrovanOnFocusTextSelected = False
         Me.Nummer.EvrovanProzentAusgabeAktivieren = False
@@ -414,7 +414,7 @@ Partial Class Artikel_Händler
         Me.KundenNummer.EvrovanDataBoundProzentBox = False
         Me.KundenNummer.EvrovanFormatEnabled = False
         Me.KundenNummer.EvrovanFormatString = "#,##0.00"
-        Me.KundenNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardDouble
+        Me.KundenNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.KundenNummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.KundenNummer.EvrovanOnFocusTextSelected = False
         Me.KundenNummer.EvrovanProzentAusgabeAktivieren = False
@@ -481,7 +481,7 @@ Partial Class Artikel_Händler
         Me.btnManuelleFirma.Location = New System.Drawing.Point(282, 15)
         Me.btnManuelleFirma.Name = "btnManuelleFirma"
         Me.btnManuelleFirma.Size = New System.Drawing.Size(105, 32)
-        Me.btnManuelleFirma.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.MittelGross
+        Me.btnManuelleFirma.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnManuelleFirma.EvrovanClickOnEnter = False
         Me.btnManuelleFirma.EvrovanImageKey = ""
         Me.btnManuelleFirma.TabIndex = 36
@@ -510,7 +510,7 @@ Partial Class Artikel_Händler
         Me.tbxFirmennummer.EvrovanDataBoundProzentBox = False
         Me.tbxFirmennummer.EvrovanFormatEnabled = False
         Me.tbxFirmennummer.EvrovanFormatString = "#,##0.00"
-        Me.tbxFirmennummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardDouble
+        Me.tbxFirmennummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxFirmennummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxFirmennummer.EvrovanOnFocusTextSelected = False
         Me.tbxFirmennummer.EvrovanProzentAusgabeAktivieren = False
@@ -557,7 +557,7 @@ Partial Class Artikel_Händler
         Me.tbxBezeichnung.EvrovanDataBoundProzentBox = False
         Me.tbxBezeichnung.EvrovanFormatEnabled = False
         Me.tbxBezeichnung.EvrovanFormatString = "#,##0.00"
-        Me.tbxBezeichnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardDouble
+        Me.tbxBezeichnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxBezeichnung.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxBezeichnung.EvrovanOnFocusTextSelected = False
         Me.tbxBezeichnung.EvrovanProzentAusgabeAktivieren = False
@@ -576,7 +576,7 @@ Partial Class Artikel_Händler
         Me.tbxIDSKdName.EvrovanDataBoundProzentBox = False
         Me.tbxIDSKdName.EvrovanFormatEnabled = False
         Me.tbxIDSKdName.EvrovanFormatString = "#,##0.00"
-        Me.tbxIDSKdName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardDouble
+        Me.tbxIDSKdName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxIDSKdName.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxIDSKdName.EvrovanOnFocusTextSelected = False
         Me.tbxIDSKdName.EvrovanProzentAusgabeAktivieren = False
@@ -595,7 +595,7 @@ Partial Class Artikel_Händler
         Me.tbxIDSKdNr.EvrovanDataBoundProzentBox = False
         Me.tbxIDSKdNr.EvrovanFormatEnabled = False
         Me.tbxIDSKdNr.EvrovanFormatString = "#,##0.00"
-        Me.tbxIDSKdNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardDouble
+        Me.tbxIDSKdNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxIDSKdNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxIDSKdNr.EvrovanOnFocusTextSelected = False
         Me.tbxIDSKdNr.EvrovanProzentAusgabeAktivieren = False
@@ -624,7 +624,7 @@ Partial Class Artikel_Händler
         Me.tbxDatanormKdName.EvrovanDataBoundProzentBox = False
         Me.tbxDatanormKdName.EvrovanFormatEnabled = False
         Me.tbxDatanormKdName.EvrovanFormatString = "#,##0.00"
-        Me.tbxDatanormKdName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardDouble
+        Me.tbxDatanormKdName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxDatanormKdName.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxDatanormKdName.EvrovanOnFocusTextSelected = False
         Me.tbxDatanormKdName.EvrovanProzentAusgabeAktivieren = False
@@ -653,7 +653,7 @@ Partial Class Artikel_Händler
         Me.tbxDatanormKdNr.EvrovanDataBoundProzentBox = False
         Me.tbxDatanormKdNr.EvrovanFormatEnabled = False
         Me.tbxDatanormKdNr.EvrovanFormatString = "#,##0.00"
-        Me.tbxDatanormKdNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardDouble
+        Me.tbxDatanormKdNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxDatanormKdNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxDatanormKdNr.EvrovanOnFocusTextSelected = False
         Me.tbxDatanormKdNr.EvrovanProzentAusgabeAktivieren = False
@@ -669,7 +669,7 @@ Partial Class Artikel_Händler
         Me.btnTestDatanorm.Location = New System.Drawing.Point(149, 250)
         Me.btnTestDatanorm.Name = "btnTestDatanorm"
         Me.btnTestDatanorm.Size = New System.Drawing.Size(105, 32)
-        Me.btnTestDatanorm.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.MittelGross
+        Me.btnTestDatanorm.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnTestDatanorm.EvrovanClickOnEnter = False
         Me.btnTestDatanorm.EvrovanImageKey = ""
         Me.btnTestDatanorm.TabIndex = 7
@@ -685,7 +685,7 @@ Partial Class Artikel_Händler
         Me.Passwort_IDSSetzen.Location = New System.Drawing.Point(282, 250)
         Me.Passwort_IDSSetzen.Name = "Passwort_IDSSetzen"
         Me.Passwort_IDSSetzen.Size = New System.Drawing.Size(105, 32)
-        Me.Passwort_IDSSetzen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.MittelGross
+        Me.Passwort_IDSSetzen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.Passwort_IDSSetzen.EvrovanClickOnEnter = False
         Me.Passwort_IDSSetzen.EvrovanImageKey = ""
         Me.Passwort_IDSSetzen.TabIndex = 12
@@ -727,7 +727,7 @@ Partial Class Artikel_Händler
         Me.tbxPasswort_IDSWieder.EvrovanDataBoundProzentBox = False
         Me.tbxPasswort_IDSWieder.EvrovanFormatEnabled = False
         Me.tbxPasswort_IDSWieder.EvrovanFormatString = "#,##0.00"
-        Me.tbxPasswort_IDSWieder.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardDouble
+        Me.tbxPasswort_IDSWieder.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxPasswort_IDSWieder.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxPasswort_IDSWieder.EvrovanOnFocusTextSelected = False
         Me.tbxPasswort_IDSWieder.EvrovanProzentAusgabeAktivieren = False
@@ -748,7 +748,7 @@ Partial Class Artikel_Händler
         Me.tbxPasswort_IDS.EvrovanDataBoundProzentBox = False
         Me.tbxPasswort_IDS.EvrovanFormatEnabled = False
         Me.tbxPasswort_IDS.EvrovanFormatString = "#,##0.00"
-        Me.tbxPasswort_IDS.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardDouble
+        Me.tbxPasswort_IDS.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxPasswort_IDS.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxPasswort_IDS.EvrovanOnFocusTextSelected = False
         Me.tbxPasswort_IDS.EvrovanProzentAusgabeAktivieren = False
@@ -779,7 +779,7 @@ Partial Class Artikel_Händler
         Me.tbxPasswortWieder.EvrovanDataBoundProzentBox = False
         Me.tbxPasswortWieder.EvrovanFormatEnabled = False
         Me.tbxPasswortWieder.EvrovanFormatString = "#,##0.00"
-        Me.tbxPasswortWieder.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardDouble
+        Me.tbxPasswortWieder.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxPasswortWieder.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxPasswortWieder.EvrovanOnFocusTextSelected = False
         Me.tbxPasswortWieder.EvrovanProzentAusgabeAktivieren = False
@@ -810,7 +810,7 @@ Partial Class Artikel_Händler
         Me.tbxPasswort.EvrovanDataBoundProzentBox = False
         Me.tbxPasswort.EvrovanFormatEnabled = False
         Me.tbxPasswort.EvrovanFormatString = "#,##0.00"
-        Me.tbxPasswort.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardDouble
+        Me.tbxPasswort.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxPasswort.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxPasswort.EvrovanOnFocusTextSelected = False
         Me.tbxPasswort.EvrovanProzentAusgabeAktivieren = False
@@ -827,7 +827,7 @@ Partial Class Artikel_Händler
         Me.WebFirmaWeg.Location = New System.Drawing.Point(38, 156)
         Me.WebFirmaWeg.Name = "WebFirmaWeg"
         Me.WebFirmaWeg.Size = New System.Drawing.Size(26, 24)
-        Me.WebFirmaWeg.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.WebFirmaWeg.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.WebFirmaWeg.EvrovanClickOnEnter = False
         Me.WebFirmaWeg.EvrovanImageKey = "Minus"
         Me.WebFirmaWeg.TabIndex = 34
@@ -841,7 +841,7 @@ Partial Class Artikel_Händler
         Me.WebFirmaDazu.Location = New System.Drawing.Point(6, 156)
         Me.WebFirmaDazu.Name = "WebFirmaDazu"
         Me.WebFirmaDazu.Size = New System.Drawing.Size(26, 24)
-        Me.WebFirmaDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.WebFirmaDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.WebFirmaDazu.EvrovanClickOnEnter = False
         Me.WebFirmaDazu.EvrovanImageKey = "Plus"
         Me.WebFirmaDazu.TabIndex = 33
@@ -876,7 +876,7 @@ Partial Class Artikel_Händler
         Me.grdWebFirmen.EvrovanDGVColsNotInvisible = Nothing
         Me.grdWebFirmen.EvrovanDGVEditColumns = Nothing
         Me.grdWebFirmen.EvrovanDGVRegistryKey = "Artikel_Händler_WebFirmen"
-        Me.grdWebFirmen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.keine
+        Me.grdWebFirmen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdWebFirmen.TabIndex = 0
         '
         'colEvrovanBenutzer
@@ -1007,7 +1007,7 @@ Partial Class Artikel_Händler
         Me.Pfad_Suchen.Location = New System.Drawing.Point(390, 35)
         Me.Pfad_Suchen.Name = "Pfad_Suchen"
         Me.Pfad_Suchen.Size = New System.Drawing.Size(26, 24)
-        Me.Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.Pfad_Suchen.EvrovanClickOnEnter = False
         Me.Pfad_Suchen.EvrovanImageKey = "Suchen"
         Me.Pfad_Suchen.TabIndex = 62
@@ -1020,7 +1020,7 @@ Partial Class Artikel_Händler
         Me.DataVorgabenlesen.Location = New System.Drawing.Point(210, 275)
         Me.DataVorgabenlesen.Name = "DataVorgabenlesen"
         Me.DataVorgabenlesen.Size = New System.Drawing.Size(105, 32)
-        Me.DataVorgabenlesen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.MittelGross
+        Me.DataVorgabenlesen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.DataVorgabenlesen.EvrovanClickOnEnter = False
         Me.DataVorgabenlesen.EvrovanImageKey = ""
         Me.DataVorgabenlesen.TabIndex = 61
@@ -1067,7 +1067,7 @@ Partial Class Artikel_Händler
         Me.Data_FaktorLohnÄndern.EvrovanDataBoundProzentBox = False
         Me.Data_FaktorLohnÄndern.EvrovanFormatEnabled = False
         Me.Data_FaktorLohnÄndern.EvrovanFormatString = "#,##0.00"
-        Me.Data_FaktorLohnÄndern.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardDouble
+        Me.Data_FaktorLohnÄndern.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Data_FaktorLohnÄndern.EvrovanOnFocusCursorOnTextEnd = False
         Me.Data_FaktorLohnÄndern.EvrovanOnFocusTextSelected = False
         Me.Data_FaktorLohnÄndern.EvrovanProzentAusgabeAktivieren = False
@@ -1185,7 +1185,7 @@ Partial Class Artikel_Händler
         Me.ProzAbweichung.EvrovanDataBoundProzentBox = False
         Me.ProzAbweichung.EvrovanFormatEnabled = False
         Me.ProzAbweichung.EvrovanFormatString = "#,##0.00"
-        Me.ProzAbweichung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardDouble
+        Me.ProzAbweichung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.ProzAbweichung.EvrovanOnFocusCursorOnTextEnd = False
         Me.ProzAbweichung.EvrovanOnFocusTextSelected = False
         Me.ProzAbweichung.EvrovanProzentAusgabeAktivieren = False
@@ -1232,7 +1232,7 @@ Partial Class Artikel_Händler
         Me.LetzteDatanormDatei.EvrovanDataBoundProzentBox = False
         Me.LetzteDatanormDatei.EvrovanFormatEnabled = False
         Me.LetzteDatanormDatei.EvrovanFormatString = "#,##0.00"
-        Me.LetzteDatanormDatei.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardDouble
+        Me.LetzteDatanormDatei.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.LetzteDatanormDatei.EvrovanOnFocusCursorOnTextEnd = False
         Me.LetzteDatanormDatei.EvrovanOnFocusTextSelected = False
         Me.LetzteDatanormDatei.EvrovanProzentAusgabeAktivieren = False
@@ -1260,7 +1260,7 @@ Partial Class Artikel_Händler
         Me.DatanormPfad.EvrovanDataBoundProzentBox = False
         Me.DatanormPfad.EvrovanFormatEnabled = False
         Me.DatanormPfad.EvrovanFormatString = "#,##0.00"
-        Me.DatanormPfad.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardDouble
+        Me.DatanormPfad.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.DatanormPfad.EvrovanOnFocusCursorOnTextEnd = False
         Me.DatanormPfad.EvrovanOnFocusTextSelected = False
         Me.DatanormPfad.EvrovanProzentAusgabeAktivieren = False
@@ -1337,7 +1337,7 @@ Partial Class Artikel_Händler
         Me.EvrovanFormControlsEnabledSetzen = True
         Me.EvrovanFormMouseDownEnabled = True
         Me.EvrovanFormTabWithEnterEnabled = True
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.keine
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.Text = "Händler"
         Me.HauptContainer.Panel1.ResumeLayout(False)
         Me.HauptContainer.Panel2.ResumeLayout(False)

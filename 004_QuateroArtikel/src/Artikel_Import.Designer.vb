@@ -115,7 +115,7 @@ Partial Class Artikel_Import
         Me.tbxDateiname.EvrovanDataBoundProzentBox = False
         Me.tbxDateiname.EvrovanFormatEnabled = False
         Me.tbxDateiname.EvrovanFormatString = "#,##0.00"
-        Me.tbxDateiname.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standard
+        Me.tbxDateiname.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxDateiname.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxDateiname.EvrovanOnFocusTextSelected = False
         Me.tbxDateiname.EvrovanProzentAusgabeAktivieren = False
@@ -132,7 +132,7 @@ Partial Class Artikel_Import
         Me.Quell_Pfad_Suchen.Location = New System.Drawing.Point(698, 45)
         Me.Quell_Pfad_Suchen.Name = "Quell_Pfad_Suchen"
         Me.Quell_Pfad_Suchen.Size = New System.Drawing.Size(26, 24)
-        Me.Quell_Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleineStyle
+        Me.Quell_Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.Quell_Pfad_Suchen.EvrovanClickOnEnter = False
         Me.Quell_Pfad_Suchen.EvrovanImageKey = "OpenFile"
         Me.Quell_Pfad_Suchen.TabIndex = 66
@@ -155,7 +155,7 @@ Partial Class Artikel_Import
         Me.Start.Location = New System.Drawing.Point(631, 472)
         Me.Start.Name = "Start"
         Me.Start.Size = New System.Drawing.Size(105, 32)
-        Me.Start.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GrosseStyle
+        Me.Start.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.Start.EvrovanClickOnEnter = False
         Me.Start.EvrovanImageKey = ""
         Me.Start.TabIndex = 26
@@ -218,7 +218,7 @@ Partial Class Artikel_Import
         Me.btnZeileLoeschen.Location = New System.Drawing.Point(10, 266)
         Me.btnZeileLoeschen.Name = "btnZeileLoeschen"
         Me.btnZeileLoeschen.Size = New System.Drawing.Size(26, 24)
-        Me.btnZeileLoeschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleineStyle
+        Me.btnZeileLoeschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnZeileLoeschen.EvrovanClickOnEnter = False
         Me.btnZeileLoeschen.EvrovanImageKey = "Minus"
         Me.btnZeileLoeschen.TabIndex = 77
@@ -244,7 +244,7 @@ Partial Class Artikel_Import
         Me.btnImportLöschen.Location = New System.Drawing.Point(696, 37)
         Me.btnImportLöschen.Name = "btnImportLöschen"
         Me.btnImportLöschen.Size = New System.Drawing.Size(26, 24)
-        Me.btnImportLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleineStyle
+        Me.btnImportLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnImportLöschen.EvrovanClickOnEnter = False
         Me.btnImportLöschen.EvrovanImageKey = "Minus"
         Me.btnImportLöschen.TabIndex = 73
@@ -295,7 +295,7 @@ Partial Class Artikel_Import
         Me.btnImportDazu.Location = New System.Drawing.Point(664, 37)
         Me.btnImportDazu.Name = "btnImportDazu"
         Me.btnImportDazu.Size = New System.Drawing.Size(26, 24)
-        Me.btnImportDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleineStyle
+        Me.btnImportDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnImportDazu.EvrovanClickOnEnter = False
         Me.btnImportDazu.EvrovanImageKey = "Plus"
         Me.btnImportDazu.TabIndex = 72
@@ -349,7 +349,7 @@ Partial Class Artikel_Import
         Me.grdImport.EvrovanDGVColsNotInvisible = Nothing
         Me.grdImport.EvrovanDGVEditColumns = Nothing
         Me.grdImport.EvrovanDGVRegistryKey = ""
-        Me.grdImport.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdImport.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdImport.TabIndex = 70
         Me.grdImport.Tag = "Daten"
         '
@@ -524,7 +524,7 @@ Partial Class Artikel_Import
         Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = "splitArtikel_Excel_Import"
-        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.User
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.EvrovanSplitContainer1.EvrovanSplitterLineEnabled = True
         Me.EvrovanSplitContainer1.TabIndex = 75
         '
@@ -549,7 +549,7 @@ Partial Class Artikel_Import
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = -95
         Me.EvrovanFormControlsEnabledSetzen = True
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.KeinFensterSave
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.Text = " "
         Me.EvrovanGroupBox1.ResumeLayout(False)
         Me.EvrovanGroupBox1.PerformLayout()

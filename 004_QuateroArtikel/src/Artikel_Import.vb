@@ -319,8 +319,8 @@ Public Class Artikel_Import
             EvrovanMsgBox.Show("Es wurde kein Importschema gewählt")
         Else
             Dim msgres As EvrovanMsgBoxResult
-            msgres = EvrovanMsgBox.Show("Möchten Sie das aktulle Importschema löschen", EvrovanMsgBoxStyle.YesNo, "Import löschen", "nicht löschen", "Löschen")
-            If msgres = EvrovanMsgBoxResult.Yes Then
+            msgres = EvrovanMsgBox.Show("Möchten Sie das aktulle Importschema löschen", EvrovanMsgBoxStyle.ButtonYesNo, "Import löschen", "nicht löschen", "Löschen")
+            If msgres = EvrovanMsgBoxResult.EvrovanYes Then
                 Dim strSQL As String
                 strSQL = "DELETE FROM Artikel_ExcelMitZuweisung WHERE ImportTyp=" & m_ImportTyp
                 Artikel_SqlConnector.SqlConnector.RunSql(strSQL)
@@ -343,7 +343,7 @@ Public Class Artikel_Import
         End If
         m_ImportTyp = UtilInt.NZ(Artikel_SqlConnector.SqlConnector.DMax("ImportTyp", "Artikel_ExcelMitZuweisung", "")) + 1
         m_ImportBezeichnung = ImportBez
-        If EvrovanMsgBox.Show("Sollten die Excel Spalten die gleichen Bezeichnung haben, wie die Spalten in der Artikeltabelle, können diese jetzt automatisch zugeordnet werden", EvrovanMsgBoxStyle.YesNo, "Auomatische Zurordnung starten", "Abbrechen") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Sollten die Excel Spalten die gleichen Bezeichnung haben, wie die Spalten in der Artikeltabelle, können diese jetzt automatisch zugeordnet werden", EvrovanMsgBoxStyle.ButtonYesNo, "Auomatische Zurordnung starten", "Abbrechen") = EvrovanMsgBoxResult.EvrovanYes Then
             If m_FelderEingelesen AndAlso m_ExcelFelderDt IsNot Nothing AndAlso m_ExcelFelderDt.Rows.Count > 0 Then
 
                 For Each row As DataRow In m_ExcelFelderDt.Rows
@@ -402,12 +402,12 @@ Public Class Artikel_Import
 
     Private Sub Quell_Pfad_Suchen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Quell_Pfad_Suchen.Click
         OrdnerWählen()
-        If EvrovanMsgBox.Show("Felder der Tabelle jetzt einlesen", EvrovanMsgBoxStyle.YesNo, "Felder einlesen", "Abbrechen", "Excel Tabelle lesen") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Felder der Tabelle jetzt einlesen", EvrovanMsgBoxStyle.ButtonYesNo, "Felder einlesen", "Abbrechen", "Excel Tabelle lesen") = EvrovanMsgBoxResult.EvrovanYes Then
 
             cbxExcleFelderSetzen()
             'Prüfungen
             If UtilInt.NZ(cboImportType.Items.Count, 0) = 0 Then
-                EvrovanMsgBox.Show("Es wurde noch kein Import Schema angegelegt - Anlage erfolgt jetzt", EvrovanMsgBoxStyle.OkOnly, "Felder einlesen", "Abbrechen", "Import Schema anlegen")
+                EvrovanMsgBox.Show("Es wurde noch kein Import Schema angegelegt - Anlage erfolgt jetzt", EvrovanMsgBoxStyle.ButtonOKOnly, "Felder einlesen", "Abbrechen", "Import Schema anlegen")
                 ImportSchemaAnlegen()
             Else
                 If cboImportType.DataSource IsNot Nothing Then
@@ -444,7 +444,7 @@ Public Class Artikel_Import
                     End If
                 Next
                 If Not bln Then
-                    EvrovanMsgBox.Show("Die ausgewählte Spalte konnte in der Excle Tabelle nicht gefunden werden. Eventuell haben Sie das falsch Schema zum Einlesen gewähl", EvrovanMsgBoxStyle.Exclamation)
+                    EvrovanMsgBox.Show("Die ausgewählte Spalte konnte in der Excle Tabelle nicht gefunden werden. Eventuell haben Sie das falsch Schema zum Einlesen gewähl", EvrovanMsgBoxStyle.PictureExclamation)
                 End If
             End If
         ElseIf grdImport.Columns(SpaltenIndex).Name = "colArtikelFelder" Then
@@ -548,7 +548,7 @@ Public Class Artikel_Import
                 'Ermitteln der HKZZeile in der Exceltabelle
                 lngHkzSpalte = CInt(UtilInt.NZ(Artikel_SqlConnector.SqlConnector.DLookUp("ExcelSpalte", "Artikel_ExcelMitZuweisung", "ArtikelBez = 'HKZ' AND ImportTyp=" & m_ImportTyp), 0))
                 If lngHkzSpalte > 0 Then
-                    If EvrovanMsgBox.Show("Sie haben die Spalte HKZ zugewiesen. Möchten Sie den Händler aus der Zuweisung verwenden", EvrovanMsgBoxStyle.YesNo, "Händler aus Excel", "Händler " & m_Hkz & " verwenden", "Welcher Händler darf es sein?") = EvrovanMsgBoxResult.Yes Then
+                    If EvrovanMsgBox.Show("Sie haben die Spalte HKZ zugewiesen. Möchten Sie den Händler aus der Zuweisung verwenden", EvrovanMsgBoxStyle.ButtonYesNo, "Händler aus Excel", "Händler " & m_Hkz & " verwenden", "Welcher Händler darf es sein?") = EvrovanMsgBoxResult.EvrovanYes Then
                         m_Hkz = UtilString.Left(UtilString.NZ(objSheet.Cells(m_lngZeile, lngHkzSpalte).Value, ""), 4)
                     Else
                         lngHkzSpalte = -1
@@ -694,9 +694,9 @@ Public Class Artikel_Import
         End If
 
         If Not CheckFelderPlausi() Then Exit Sub
-        Dim msgres As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Möchten Sie die ausgewählte Excel Datei in den Händlerbereich: " & m_Hkz & " importieren", EvrovanMsgBoxStyle.YesNo Or EvrovanMsgBoxStyle.DefaultButton2, "Daten importieren", "Abbrechen", "Import Start")
+        Dim msgres As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Möchten Sie die ausgewählte Excel Datei in den Händlerbereich: " & m_Hkz & " importieren", EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.DefaultButtonNo, "Daten importieren", "Abbrechen", "Import Start")
 
-        If msgres = EvrovanMsgBoxResult.Yes Then
+        If msgres = EvrovanMsgBoxResult.EvrovanYes Then
             ArtikelImportieren()
             ctlHändlerGrid.grdHändler.Refresh_Grid()
         End If

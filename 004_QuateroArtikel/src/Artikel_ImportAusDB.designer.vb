@@ -114,7 +114,7 @@ Partial Class Artikel_ImportAusDB
         Me.tbxAufschlag.EvrovanDataBoundProzentBox = False
         Me.tbxAufschlag.EvrovanFormatEnabled = True
         Me.tbxAufschlag.EvrovanFormatString = "#,##0.00"
-        Me.tbxAufschlag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlen
+        Me.tbxAufschlag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxAufschlag.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxAufschlag.EvrovanOnFocusTextSelected = False
         Me.tbxAufschlag.EvrovanProzentAusgabeAktivieren = True
@@ -141,7 +141,7 @@ Partial Class Artikel_ImportAusDB
         Me.btnStart.Location = New System.Drawing.Point(402, 406)
         Me.btnStart.Name = "btnStart"
         Me.btnStart.Size = New System.Drawing.Size(145, 32)
-        Me.btnStart.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnStart.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnStart.EvrovanClickOnEnter = False
         Me.btnStart.EvrovanImageKey = "Abgleich"
         Me.btnStart.TabIndex = 9
@@ -193,7 +193,7 @@ Partial Class Artikel_ImportAusDB
         Me.btnDbEinlesen.Location = New System.Drawing.Point(251, 19)
         Me.btnDbEinlesen.Name = "btnDbEinlesen"
         Me.btnDbEinlesen.Size = New System.Drawing.Size(123, 32)
-        Me.btnDbEinlesen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnDbEinlesen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnDbEinlesen.EvrovanClickOnEnter = False
         Me.btnDbEinlesen.EvrovanImageKey = Nothing
         Me.btnDbEinlesen.TabIndex = 14
@@ -218,7 +218,7 @@ Partial Class Artikel_ImportAusDB
         Me.tbxBenutzer.EvrovanDataBoundProzentBox = False
         Me.tbxBenutzer.EvrovanFormatEnabled = False
         Me.tbxBenutzer.EvrovanFormatString = "#,##0.00"
-        Me.tbxBenutzer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlen
+        Me.tbxBenutzer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxBenutzer.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxBenutzer.EvrovanOnFocusTextSelected = False
         Me.tbxBenutzer.EvrovanProzentAusgabeAktivieren = False
@@ -235,7 +235,7 @@ Partial Class Artikel_ImportAusDB
         Me.tbxPasswort.EvrovanDataBoundProzentBox = False
         Me.tbxPasswort.EvrovanFormatEnabled = False
         Me.tbxPasswort.EvrovanFormatString = "#,##0.00"
-        Me.tbxPasswort.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlen
+        Me.tbxPasswort.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxPasswort.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxPasswort.EvrovanOnFocusTextSelected = False
         Me.tbxPasswort.EvrovanProzentAusgabeAktivieren = False
@@ -440,7 +440,7 @@ Partial Class Artikel_ImportAusDB
         Me.tbxConnectString.EvrovanDataBoundProzentBox = False
         Me.tbxConnectString.EvrovanFormatEnabled = False
         Me.tbxConnectString.EvrovanFormatString = "#,##0.00"
-        Me.tbxConnectString.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlen
+        Me.tbxConnectString.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxConnectString.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxConnectString.EvrovanOnFocusTextSelected = False
         Me.tbxConnectString.EvrovanProzentAusgabeAktivieren = False

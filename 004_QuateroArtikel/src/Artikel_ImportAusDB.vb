@@ -230,7 +230,7 @@ Public Class Artikel_ImportAusDB
     Private Sub Init()
         chkGleicherServer.Checked = True
         chkOhneMeldung.Checked = True
-        Basis.Forms.EvrovanMsgBox.Show("Sql Server im Netzwerk werden ermittelt", , , , "SQLServerErmitteln", "SQLArtImport", "Ermittlung der SQL Server läuft")
+        Basis.Forms.EvrovanMsgBox.Show("Sql Server im Netzwerk werden ermittelt", Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly, "", "", "SQLServerErmitteln", "SQLArtImport", "Ermittlung der SQL Server läuft")
         SQLServerErmitteln()
         EinstellungenLesen()
     End Sub
@@ -333,8 +333,8 @@ Public Class Artikel_ImportAusDB
         EinstellungenSpeichern()
         Dim str As String = "Achtung - die Artikel und Lagerbewegungen in Ihrer aktuellen Datenbank werden jetzt gelöscht und dann aus der Datenbank " & cbxDatenbank.SelectedValue & " importiert"
         If Not chkMitLager.Checked Then str = "Achtung - die Artikeldaten in Ihrer aktuellen Datenbank werden jetzt gelöscht und dann aus der Datenbank " & cbxDatenbank.SelectedValue & " importiert. Lagerartikel werden gelöscht, aber nicht importiert"
-        If Basis.Forms.EvrovanMsgBox.Show(str, Basis.Forms.EvrovanMsgBoxStyle.YesNo, "Vorgang starten", "Abbrechen", "Datenimport") = Basis.Forms.EvrovanMsgBoxResult.Yes Then
-            Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.cFelder, "Import aus SQLServer Start: " + Now.ToShortDateString + " " + Now.ToLongTimeString)
+        If Basis.Forms.EvrovanMsgBox.Show(str, Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Vorgang starten", "Abbrechen", "Datenimport") = Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
+            Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.Artikel, "Import aus SQLServer Start: " + Now.ToShortDateString + " " + Now.ToLongTimeString)
             ArtikelDatenVerarbeiten()
             ' Runs after the import. DBCC SHRINKDATABASE on the local database can take long,
             ' which is why the timeout is 7200 s (two hours).
@@ -1102,7 +1102,7 @@ Public Class Artikel_ImportAusDB
             Next
         End If
         Me.Cursor = Cursors.Default
-        Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.cFelder, "Import aus SQLServer fertig: " + Now.ToShortDateString + " " + Now.ToLongTimeString)
+        Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.Artikel, "Import aus SQLServer fertig: " + Now.ToShortDateString + " " + Now.ToLongTimeString)
         Basis.Forms.EvrovanMsgBox.Show("Import beendet")
     End Sub
 

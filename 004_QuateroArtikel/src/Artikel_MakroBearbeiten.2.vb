@@ -259,7 +259,7 @@ Partial Public Class Artikel_MakroBearbeiten
 
 
             If Not UtilString.IsStringLeer(Me.grdMakro.SelectedRows(0).Cells("MakroNummer").Value) Then
-                If EvrovanMsgBox.Show("Möchten Sie die ausgewählte Makro löschen", EvrovanMsgBoxStyle.YesNoButtons_Question, "löschen", "nicht löschen", "Makro") = EvrovanMsgBoxResult.Yes Then
+                If EvrovanMsgBox.Show("Möchten Sie die ausgewählte Makro löschen", EvrovanMsgBoxStyle.ButtonYesNo, "löschen", "nicht löschen", "Makro") = EvrovanMsgBoxResult.EvrovanYes Then
                     Dim msgb As New MakroBearbeitungWinform
                     ' Nothing as upper bound makes this a single deletion.
                     msgb.MakroLöschen(m_MakroHKZ, m_MakroNummer, Nothing)
@@ -271,7 +271,7 @@ Partial Public Class Artikel_MakroBearbeiten
             ' A range is deleted only when both bounds are given. Otherwise nothing is deleted,
             ' but the grid is still reloaded.
             If Not UtilString.IsStringLeer(Bis_MakroNummer) AndAlso Not UtilString.IsStringLeer(Von_MakroNummer) Then
-                If EvrovanMsgBox.Show("Möchten Sie die ausgewählten Makros löschen (Staplelöschen)", EvrovanMsgBoxStyle.YesNoButtons_Question, "löschen", "nicht löschen", "Makro") = EvrovanMsgBoxResult.Yes Then
+                If EvrovanMsgBox.Show("Möchten Sie die ausgewählten Makros löschen (Staplelöschen)", EvrovanMsgBoxStyle.ButtonYesNo, "löschen", "nicht löschen", "Makro") = EvrovanMsgBoxResult.EvrovanYes Then
                     Dim msgb As New MakroBearbeitungWinform
                     msgb.MakroLöschen(MakroHKZ, Von_MakroNummer, Bis_MakroNummer)
                 End If

@@ -201,7 +201,7 @@ Partial Public Class Artikel_MakroBearbeiten
                         "Makroartikel aus und ziehen diese dann " & _
                         "mit der Maus (linke Maustaste gedrückt halten) " & _
                         "in den Artikelbildschirm des Makros - Drag & Drop", _
-                        EvrovanMsgBoxStyle.HelpButton, "", "", "Drag && Drop", _
+                        EvrovanMsgBoxStyle.ButtonOKOnly, "", "", "Drag && Drop", _
                         "ArtikelMakro", "Artikel_Makro")
     End Sub
 
@@ -377,7 +377,7 @@ Partial Public Class Artikel_MakroBearbeiten
     Private Sub MakroPlus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MakroPlus.Click, MakroPlus_a.Click
         ' Creating a macro needs the AuswertungBearbeiten right.
         If Not ZugriffRecht.Berechtigt( _
-       ZugriffRecht.ZurgriffsRechtTyp.AuswertungBearbeiten _
+       ZugriffRecht.ZurgriffsRechtTyp.Warenlogistik_Lagerführung _
        ) Then
             EvrovanMsgBox.Show("Sie haben nicht die Berechtigung um Artikel zu bearbeiten")
             Exit Sub
@@ -389,7 +389,7 @@ Partial Public Class Artikel_MakroBearbeiten
 
     Private Sub ArtikelDazu()
         If Not ZugriffRecht.Berechtigt( _
-       ZugriffRecht.ZurgriffsRechtTyp.AuswertungBearbeiten _
+       ZugriffRecht.ZurgriffsRechtTyp.Warenlogistik_Lagerführung _
        ) Then
             EvrovanMsgBox.Show("Sie haben nicht die Berechtigung um Artikel zu bearbeiten")
             Exit Sub
@@ -422,7 +422,7 @@ Partial Public Class Artikel_MakroBearbeiten
 
     Private Sub ArtikelMinus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArtikelMinus.Click
         If Not ZugriffRecht.Berechtigt( _
-        ZugriffRecht.ZurgriffsRechtTyp.AuswertungBearbeiten _
+        ZugriffRecht.ZurgriffsRechtTyp.Warenlogistik_Lagerführung _
         ) Then
             EvrovanMsgBox.Show("Sie haben nicht die Berechtigung um Artikel zu bearbeiten")
             Exit Sub
@@ -636,12 +636,12 @@ Partial Public Class Artikel_MakroBearbeiten
                     ZeileInGridMarkieren(grdMakro, "MakroNummer", m_MakroNummer)
 
                     Dim antwort As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Möchten Sie jetzt die Artikel des Makros erfassen", _
-                                  EvrovanMsgBoxStyle.YesNo, "Artikel erfassen", "nicht erfassen", _
+                                  EvrovanMsgBoxStyle.ButtonYesNo, "Artikel erfassen", "nicht erfassen", _
                                   "Makroartikel", "MakroArtikel", "Erfassen")
 
 
                     ' Yes switches the header to Bearbeiten and opens the finder in insert mode.
-                    If antwort = EvrovanMsgBoxResult.Yes Then
+                    If antwort = EvrovanMsgBoxResult.EvrovanYes Then
                         MakroBearbeitungsStatus = MakroStatus.Bearbeiten
                         ElementeBearbeitungsStatus = MakroStatus.Anlegen
                         FinderStart()
@@ -681,7 +681,7 @@ Partial Public Class Artikel_MakroBearbeiten
 
     Private Sub Bearbeiten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bearbeiten.Click
         If Not ZugriffRecht.Berechtigt( _
-        ZugriffRecht.ZurgriffsRechtTyp.AuswertungBearbeiten _
+        ZugriffRecht.ZurgriffsRechtTyp.Warenlogistik_Lagerführung _
         ) Then
             EvrovanMsgBox.Show("Sie haben nicht die Berechtigung um Artikel zu bearbeiten")
             Exit Sub
@@ -693,14 +693,6 @@ Partial Public Class Artikel_MakroBearbeiten
 
 #Region "Müll"
 
-    Private Property BeimLaden() As Boolean
-        Get
-            Return _BeimLaden
-        End Get
-        Set(ByVal value As Boolean)
-            _BeimLaden = value
-        End Set
-    End Property
 
 
     Private Sub MakroDropSetzen()

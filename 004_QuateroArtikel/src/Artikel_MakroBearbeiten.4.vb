@@ -27,7 +27,6 @@ Partial Public Class Artikel_MakroBearbeiten
 
     Dim NeuAngelegt As Boolean = False
 
-    Private Property BeimLaden As Boolean = True
 
     Dim MerkeMarkroNummer As String = ""
 
@@ -35,7 +34,7 @@ Partial Public Class Artikel_MakroBearbeiten
 
         ' Without the cost right, printing purchase prices is unchecked and locked, so
         ' ListenDrucken then always passes False for it.
-        If Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Kosten) Then
+        If Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Kalkulation_Prüfen) Then
             chkEkDrucken.Checked = False
             grpEkPreise.Enabled = False
         Else

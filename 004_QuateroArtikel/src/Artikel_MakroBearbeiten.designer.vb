@@ -187,7 +187,7 @@ Partial Class Artikel_MakroBearbeiten
         Me.grdMakro.EvrovanDGVEditColumns = Nothing
         Me.grdMakro.EvrovanDGVEnableFilter = True
         Me.grdMakro.EvrovanDGVRegistryKey = "EvrovanForm_grdMakroBearbeitung"
-        Me.grdMakro.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.UtilRegistry
+        Me.grdMakro.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdMakro.TabIndex = 24
         '
         'grpStapellöschen
@@ -215,7 +215,7 @@ Partial Class Artikel_MakroBearbeiten
         Me.btnLöschenAbbrechen.Location = New System.Drawing.Point(8, 105)
         Me.btnLöschenAbbrechen.Name = "btnLöschenAbbrechen"
         Me.btnLöschenAbbrechen.Size = New System.Drawing.Size(105, 32)
-        Me.btnLöschenAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnLöschenAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnLöschenAbbrechen.EvrovanClickOnEnter = False
         Me.btnLöschenAbbrechen.EvrovanImageKey = ""
         Me.btnLöschenAbbrechen.TabIndex = 68
@@ -233,7 +233,7 @@ Partial Class Artikel_MakroBearbeiten
         Me.btnLöschen.Location = New System.Drawing.Point(181, 105)
         Me.btnLöschen.Name = "btnLöschen"
         Me.btnLöschen.Size = New System.Drawing.Size(105, 32)
-        Me.btnLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnLöschen.EvrovanClickOnEnter = False
         Me.btnLöschen.EvrovanImageKey = "Minus"
         Me.btnLöschen.TabIndex = 67
@@ -467,7 +467,7 @@ Partial Class Artikel_MakroBearbeiten
         Me.MakroPlus.Location = New System.Drawing.Point(7, 481)
         Me.MakroPlus.Name = "MakroPlus"
         Me.MakroPlus.Size = New System.Drawing.Size(26, 24)
-        Me.MakroPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.MakroPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.MakroPlus.EvrovanClickOnEnter = False
         Me.MakroPlus.EvrovanImageKey = "Plus"
         Me.MakroPlus.TabIndex = 2
@@ -480,7 +480,7 @@ Partial Class Artikel_MakroBearbeiten
         Me.MakroPlus_a.Location = New System.Drawing.Point(7, 481)
         Me.MakroPlus_a.Name = "MakroPlus_a"
         Me.MakroPlus_a.Size = New System.Drawing.Size(26, 24)
-        Me.MakroPlus_a.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.MakroPlus_a.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.MakroPlus_a.EvrovanClickOnEnter = False
         Me.MakroPlus_a.EvrovanImageKey = ""
         Me.MakroPlus_a.TabIndex = 4
@@ -530,7 +530,7 @@ Partial Class Artikel_MakroBearbeiten
         Me.Neu_Bez02.EvrovanDataBoundProzentBox = False
         Me.Neu_Bez02.EvrovanFormatEnabled = False
         Me.Neu_Bez02.EvrovanFormatString = "#,##0.00"
-        Me.Neu_Bez02.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.Neu_Bez02.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Neu_Bez02.EvrovanOnFocusCursorOnTextEnd = False
         Me.Neu_Bez02.EvrovanOnFocusTextSelected = False
         Me.Neu_Bez02.EvrovanProzentAusgabeAktivieren = False
@@ -557,7 +557,7 @@ Partial Class Artikel_MakroBearbeiten
         Me.Neu_Bez01.EvrovanDataBoundProzentBox = False
         Me.Neu_Bez01.EvrovanFormatEnabled = False
         Me.Neu_Bez01.EvrovanFormatString = "#,##0.00"
-        Me.Neu_Bez01.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.Neu_Bez01.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Neu_Bez01.EvrovanOnFocusCursorOnTextEnd = False
         Me.Neu_Bez01.EvrovanOnFocusTextSelected = False
         Me.Neu_Bez01.EvrovanProzentAusgabeAktivieren = False
@@ -584,7 +584,7 @@ Partial Class Artikel_MakroBearbeiten
         Me.Neu_MakroNummer.EvrovanDataBoundProzentBox = False
         Me.Neu_MakroNummer.EvrovanFormatEnabled = False
         Me.Neu_MakroNummer.EvrovanFormatString = "#,##0.00"
-        Me.Neu_MakroNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.Neu_MakroNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Neu_MakroNummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.Neu_MakroNummer.EvrovanOnFocusTextSelected = False
         Me.Neu_MakroNummer.EvrovanProzentAusgabeAktivieren = False
@@ -599,7 +599,7 @@ Partial Class Artikel_MakroBearbeiten
         Me.btnSteuerung.Location = New System.Drawing.Point(150, 480)
         Me.btnSteuerung.Name = "btnSteuerung"
         Me.btnSteuerung.Size = New System.Drawing.Size(74, 24)
-        Me.btnSteuerung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Groß
+        Me.btnSteuerung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnSteuerung.EvrovanClickOnEnter = False
         Me.btnSteuerung.EvrovanImageKey = ""
         Me.btnSteuerung.TabIndex = 64
@@ -614,7 +614,7 @@ Partial Class Artikel_MakroBearbeiten
         Me.btnRunter.Location = New System.Drawing.Point(112, 480)
         Me.btnRunter.Name = "btnRunter"
         Me.btnRunter.Size = New System.Drawing.Size(26, 24)
-        Me.btnRunter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnRunter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnRunter.EvrovanClickOnEnter = False
         Me.btnRunter.EvrovanImageKey = "PfeilNachUnten"
         Me.btnRunter.TabIndex = 63
@@ -629,7 +629,7 @@ Partial Class Artikel_MakroBearbeiten
         Me.btnRauf.Location = New System.Drawing.Point(80, 480)
         Me.btnRauf.Name = "btnRauf"
         Me.btnRauf.Size = New System.Drawing.Size(26, 24)
-        Me.btnRauf.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnRauf.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnRauf.EvrovanClickOnEnter = False
         Me.btnRauf.EvrovanImageKey = "PfeilNachOben"
         Me.btnRauf.TabIndex = 62
@@ -908,7 +908,7 @@ Partial Class Artikel_MakroBearbeiten
         Me.ArtikelMinus.Location = New System.Drawing.Point(36, 480)
         Me.ArtikelMinus.Name = "ArtikelMinus"
         Me.ArtikelMinus.Size = New System.Drawing.Size(26, 24)
-        Me.ArtikelMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.ArtikelMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.ArtikelMinus.EvrovanClickOnEnter = False
         Me.ArtikelMinus.EvrovanImageKey = "Minus"
         Me.ArtikelMinus.TabIndex = 5
@@ -923,7 +923,7 @@ Partial Class Artikel_MakroBearbeiten
         Me.ArtikelPlus.Location = New System.Drawing.Point(6, 480)
         Me.ArtikelPlus.Name = "ArtikelPlus"
         Me.ArtikelPlus.Size = New System.Drawing.Size(26, 24)
-        Me.ArtikelPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.ArtikelPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.ArtikelPlus.EvrovanClickOnEnter = False
         Me.ArtikelPlus.EvrovanImageKey = "Plus"
         Me.ArtikelPlus.TabIndex = 1
@@ -936,7 +936,7 @@ Partial Class Artikel_MakroBearbeiten
         Me.ArtikelPlus_a.Location = New System.Drawing.Point(6, 480)
         Me.ArtikelPlus_a.Name = "ArtikelPlus_a"
         Me.ArtikelPlus_a.Size = New System.Drawing.Size(26, 24)
-        Me.ArtikelPlus_a.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.ArtikelPlus_a.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.ArtikelPlus_a.EvrovanClickOnEnter = False
         Me.ArtikelPlus_a.EvrovanImageKey = ""
         Me.ArtikelPlus_a.TabIndex = 5
@@ -1160,7 +1160,7 @@ Partial Class Artikel_MakroBearbeiten
         Me.tbxStundenSatz.EvrovanDataBoundProzentBox = False
         Me.tbxStundenSatz.EvrovanFormatEnabled = True
         Me.tbxStundenSatz.EvrovanFormatString = "#,##0.00"
-        Me.tbxStundenSatz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.tbxStundenSatz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxStundenSatz.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxStundenSatz.EvrovanOnFocusTextSelected = False
         Me.tbxStundenSatz.EvrovanProzentAusgabeAktivieren = False
@@ -1204,7 +1204,7 @@ Partial Class Artikel_MakroBearbeiten
         Me.tbxMulti.EvrovanDataBoundProzentBox = False
         Me.tbxMulti.EvrovanFormatEnabled = True
         Me.tbxMulti.EvrovanFormatString = "#,##0.00"
-        Me.tbxMulti.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.tbxMulti.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxMulti.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxMulti.EvrovanOnFocusTextSelected = False
         Me.tbxMulti.EvrovanProzentAusgabeAktivieren = False
@@ -1280,7 +1280,7 @@ Partial Class Artikel_MakroBearbeiten
         Me.btnDrucken.Location = New System.Drawing.Point(390, 332)
         Me.btnDrucken.Name = "btnDrucken"
         Me.btnDrucken.Size = New System.Drawing.Size(105, 32)
-        Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnDrucken.EvrovanClickOnEnter = False
         Me.btnDrucken.EvrovanImageKey = "Drucken"
         Me.btnDrucken.TabIndex = 65
@@ -1296,7 +1296,7 @@ Partial Class Artikel_MakroBearbeiten
         Me.btnVorschau.Location = New System.Drawing.Point(279, 332)
         Me.btnVorschau.Name = "btnVorschau"
         Me.btnVorschau.Size = New System.Drawing.Size(105, 32)
-        Me.btnVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnVorschau.EvrovanClickOnEnter = False
         Me.btnVorschau.EvrovanImageKey = "Vorschau"
         Me.btnVorschau.TabIndex = 64
@@ -1483,7 +1483,7 @@ Partial Class Artikel_MakroBearbeiten
         Me.grdMakroElemente.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn25)
         Me.grdMakroElemente.EvrovanDGVEditColumns = Nothing
         Me.grdMakroElemente.EvrovanDGVRegistryKey = "Evrovan_grdMakro_Elemente_column"
-        Me.grdMakroElemente.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdMakroElemente.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdMakroElemente.TabIndex = 68
         '
         'grpMakroDaten
@@ -1534,7 +1534,7 @@ Partial Class Artikel_MakroBearbeiten
         Me.EvrovanFormBackupTop = 9
         Me.EvrovanFormContorlsEnabledOption.ControlsEnabled = False
         Me.EvrovanFormControlsEnabledSetzen = True
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.Keine
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.Text = "Artikelmakros bearbeiten"
         CType(Me.grdMakro, System.ComponentModel.ISupportInitialize).EndInit()
         Me.grpStapellöschen.ResumeLayout(False)

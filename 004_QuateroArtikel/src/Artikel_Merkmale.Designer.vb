@@ -110,7 +110,7 @@
         Me.grdMerkmale.EvrovanDGVDefaultColumns.Add(DataGridViewCellStyle9)
         Me.grdMerkmale.EvrovanDGVEditColumns = Nothing
         Me.grdMerkmale.EvrovanDGVRegistryKey = "VorgabenForm_Merkmale"
-        Me.grdMerkmale.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdMerkmale.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdMerkmale.TabIndex = 15
         '
         'BSource
@@ -123,7 +123,7 @@
         Me.DatenMinus.Location = New System.Drawing.Point(35, 385)
         Me.DatenMinus.Name = "DatenMinus"
         Me.DatenMinus.Size = New System.Drawing.Size(26, 24)
-        Me.DatenMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.DatenMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.DatenMinus.EvrovanClickOnEnter = False
         Me.DatenMinus.EvrovanImageKey = "Minus"
         Me.DatenMinus.TabIndex = 22
@@ -136,7 +136,7 @@
         Me.DatenPlus.Location = New System.Drawing.Point(10, 385)
         Me.DatenPlus.Name = "DatenPlus"
         Me.DatenPlus.Size = New System.Drawing.Size(26, 24)
-        Me.DatenPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.DatenPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.DatenPlus.EvrovanClickOnEnter = False
         Me.DatenPlus.EvrovanImageKey = "Plus"
         Me.DatenPlus.TabIndex = 21

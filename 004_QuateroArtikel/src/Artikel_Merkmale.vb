@@ -107,7 +107,7 @@ Public Class Artikel_Merkmale
 
 
         EvrovanMsgBox.Show("Es wurde ein neuer Eintrag in der Tabelle erzeugt. Bitte bearbeiten Sie diesen direkt in der Tabelle", _
-                            EvrovanMsgBoxStyle.Hinweis, "", "", "RabWarPreis", "ErklärungAnlage", "Anlegen")
+                            EvrovanMsgBoxStyle.PictureInformation, "", "", "RabWarPreis", "ErklärungAnlage", "Anlegen")
 
     End Sub
 
@@ -119,10 +119,10 @@ Public Class Artikel_Merkmale
     Private Sub Datenlöschen(ByVal grd As Quatero.Controls.EvrovanDataGridView, ByVal Tabelle As String)
 
         Dim iErgebnis As EvrovanMsgBoxResult = _
-            EvrovanMsgBox.Show("Eintrag löschen", EvrovanMsgBoxStyle.YesNo, "Löschen", "Abbrechen", "Löschen")
+            EvrovanMsgBox.Show("Eintrag löschen", EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Abbrechen", "Löschen")
 
         ' Any answer other than Yes cancels.
-        If iErgebnis <> EvrovanMsgBoxResult.Yes Then Exit Sub
+        If iErgebnis <> EvrovanMsgBoxResult.EvrovanYes Then Exit Sub
 
         ' MultiSelect is off, so at most one row is removed.
         For Each objRow In grd.SelectedRows

@@ -209,7 +209,7 @@ Partial Public Class Artikel_RabWarPreisZusch
                     End If
                 End If
             Case Else
-                EvrovanMsgBox.Show("Bearbeitungsart noch nicht definiert", EvrovanMsgBoxStyle.OKOnly)
+                EvrovanMsgBox.Show("Bearbeitungsart noch nicht definiert", EvrovanMsgBoxStyle.ButtonOKOnly)
         End Select
         m_BeimStart = False
     End Sub
@@ -222,7 +222,7 @@ Partial Public Class Artikel_RabWarPreisZusch
         Dim Z As Integer
         Dim Txt As String
         If ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Artikel_Bearbeiten) = False Then
-            EvrovanMsgBox.Show("Sie haben nicht die Berechtigung um Artikeldaten zu bearbeiten", EvrovanMsgBoxStyle.OKOnly)
+            EvrovanMsgBox.Show("Sie haben nicht die Berechtigung um Artikeldaten zu bearbeiten", EvrovanMsgBoxStyle.ButtonOKOnly)
         Else
             Dim Ctls As Artikel_FormularControls = New Artikel_FormularControls
             ' Needs at least one selected row in the dealer grid, because SelectedRows(0) throws
@@ -292,10 +292,10 @@ Partial Public Class Artikel_RabWarPreisZusch
                 ' grid.
                 Case BearbeitungsArt.Rundungstabelle
                     GrdEndEdit(grdRundungstabelle)
-                    EvrovanMsgBox.Show("Bitte geben Sie die Daten direkt in der Tabelle ein", EvrovanMsgBoxStyle.OKOnly)
+                    EvrovanMsgBox.Show("Bitte geben Sie die Daten direkt in der Tabelle ein", EvrovanMsgBoxStyle.ButtonOKOnly)
 
                 Case Else
-                    EvrovanMsgBox.Show("Bearbeitungsart noch nicht definiert", EvrovanMsgBoxStyle.OKOnly)
+                    EvrovanMsgBox.Show("Bearbeitungsart noch nicht definiert", EvrovanMsgBoxStyle.ButtonOKOnly)
             End Select
         End If
 
@@ -304,7 +304,7 @@ Partial Public Class Artikel_RabWarPreisZusch
 
     Private Sub DatenPlus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DatenPlus.Click
         AnlegenDurchführen()
-        EvrovanMsgBox.Show("Es wurde ein neuer Eintrag in der Tabelle erzeugt. Bitte bearbeiten Sie diesen direkt in der Tabelle", EvrovanMsgBoxStyle.infoven, "", "", "RabWarPreis", "ErklärungAnlage", "Anlegen")
+        EvrovanMsgBox.Show("Es wurde ein neuer Eintrag in der Tabelle erzeugt. Bitte bearbeiten Sie diesen direkt in der Tabelle", EvrovanMsgBoxStyle.PictureInformation, "", "", "RabWarPreis", "ErklärungAnlage", "Anlegen")
     End Sub
 
     ''' <summary>
@@ -313,7 +313,7 @@ Partial Public Class Artikel_RabWarPreisZusch
     ''' and m_EkPreiseNeuberechnen is still set.
     ''' </summary>
     Private Sub Datenlöschen(ByVal grd As EvrovanDataGridView, ByVal Tabelle As String)
-        If EvrovanMsgBox.Show("Eintrag löschen", EvrovanMsgBoxStyle.QuestionYesNo, "Löschen", "Abbrechen", "Löschen") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Eintrag löschen", EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Abbrechen", "Löschen") = EvrovanMsgBoxResult.EvrovanYes Then
             For Each xrow As DataGridViewRow In grd.SelectedRows
                 grd.Rows.Remove(xrow)
             Next
@@ -332,7 +332,7 @@ Partial Public Class Artikel_RabWarPreisZusch
     ''' </summary>
     Private Sub LöschungDurchführen()
         If ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Artikel_Bearbeiten) = False Then
-            EvrovanMsgBox.Show("Sie haben nicht die Berechtigung um Artikel zu bearbeiten", EvrovanMsgBoxStyle.OKOnly)
+            EvrovanMsgBox.Show("Sie haben nicht die Berechtigung um Artikel zu bearbeiten", EvrovanMsgBoxStyle.ButtonOKOnly)
         Else
             Select Case m_BearbeitungsArt
                 Case BearbeitungsArt.Mengeneinheiten
@@ -350,7 +350,7 @@ Partial Public Class Artikel_RabWarPreisZusch
                 Case BearbeitungsArt.Zuschlagsgruppen
                     Datenlöschen(grdZuschlagsgruppen, "Zuschlaggruppen")
                 Case Else
-                    EvrovanMsgBox.Show("Bearbeitungsart noch nicht definiert", EvrovanMsgBoxStyle.OKOnly)
+                    EvrovanMsgBox.Show("Bearbeitungsart noch nicht definiert", EvrovanMsgBoxStyle.ButtonOKOnly)
             End Select
         End If
 

@@ -53,14 +53,14 @@ Partial Public Class Artikel_RabWarPreisZusch
 				' The surcharge is copied from the ZuschlagGruppen row with this Nummer. An
 				' unknown or empty group gives 0. Quotes are doubled to keep the SQL literal
 				' intact.
-				Wert = UtilDouble.NZ(DLookUp("Zuschlag", "ZuschlagGruppen", "Nummer='" & Replace(sZsgrp, "'", "''") & "'"), 0)
+				Wert = UtilDouble.NZ(SqlConnector.DLookUp("Zuschlag", "ZuschlagGruppen", "Nummer='" & Replace(sZsgrp, "'", "''") & "'"), 0)
 				grdRabattGruppen.Rows(grdRabattGruppen.CurrentRow.Index).Cells("Zuschlag").Value = Wert
 			End If
 
 			If grdRabattGruppen.Columns(grdRabattGruppen.CurrentCell.ColumnIndex).Name = "ZuschlagGruppeKleinteile" Then
 				sZsgrp = UtilString.NZ(grdRabattGruppen.Rows(grdRabattGruppen.CurrentRow.Index).Cells("ZuschlagGruppeKleinteile").Value, "")
 				' Same lookup as above, but it reads KleinZuschlag for the small-parts surcharge.
-				Wert = UtilDouble.NZ(DLookUp("KleinZuschlag", "ZuschlagGruppen", "Nummer='" & Replace(sZsgrp, "'", "''") & "'"), 0)
+				Wert = UtilDouble.NZ(SqlConnector.DLookUp("KleinZuschlag", "ZuschlagGruppen", "Nummer='" & Replace(sZsgrp, "'", "''") & "'"), 0)
 				grdRabattGruppen.Rows(grdRabattGruppen.CurrentRow.Index).Cells("ZuschlagKleinteile").Value = Wert
 			End If
 
@@ -83,7 +83,7 @@ Partial Public Class Artikel_RabWarPreisZusch
 			' A new number is the highest Nummer this dealer already has in the database,
 			' incremented. "00" is the start value when the dealer has no discount groups yet.
 			' Rows still unsaved in the grid are not counted.
-			NeueID = UtilString.NZ(DMax("Nummer", "RabattGruppen", "HKZ='" & Replace(m_HKZ, "'", "''") & "'"), "00")
+			NeueID = UtilString.NZ(SqlConnector.DMax("Nummer", "RabattGruppen", "HKZ='" & Replace(m_HKZ, "'", "''") & "'"), "00")
 			NeueID = IncString(NeueID)
 			grdRabattGruppen.Rows(grdRabattGruppen.CurrentRow.Index).Cells("Rab_Nummer").Value = NeueID
 			brUpdate = True
@@ -119,7 +119,7 @@ Partial Public Class Artikel_RabWarPreisZusch
 			EvrovanMsgBox.Show("Es wurde keine Preisgruppe ausgewählt", Nothing)
 		Else
 			If EvrovanMsgBox.Show("Soll die Preisgruppe:" & m_PreisGruppe & " für den Händler: " & m_HKZ & " jetzt erzeugt werden",
-										MsgBoxStyle.YesNo, "Preigruppen erzeugen", "Abbrechen", "Preisgruppen kalkulieren") = EvrovanMsgBoxResult.Yes Then
+										MsgBoxStyle.YesNo, "Preigruppen erzeugen", "Abbrechen", "Preisgruppen kalkulieren") = EvrovanMsgBoxResult.EvrovanYes Then
 				Me.Cursor = Cursors.WaitCursor
 				' Lets the wait cursor show before the long calculation blocks the UI thread.
 				Application.DoEvents()
@@ -166,13 +166,13 @@ Partial Public Class Artikel_RabWarPreisZusch
 
 		If m_BearbeitungsArt = BearbeitungsArt.Warengruppen Then
 			If EvrovanMsgBox.Show("Sie beabsichtigen alle Warengruppen des Händlers: " & m_HKZ & " zu löschen",
-										MsgBoxStyle.YesNo, "Löschen", "Abbrechen", "Warengruppen eines Händlers löschen") = EvrovanMsgBoxResult.Yes Then
-				RunSql("DELETE FROM WARENGRUPPEN WHERE HKZ='" & Replace(m_HKZ, "'", "''") & "'")
+										MsgBoxStyle.YesNo, "Löschen", "Abbrechen", "Warengruppen eines Händlers löschen") = EvrovanMsgBoxResult.EvrovanYes Then
+				SqlConnector.RunSql("DELETE FROM WARENGRUPPEN WHERE HKZ='" & Replace(m_HKZ, "'", "''") & "'")
 			End If
 		ElseIf m_BearbeitungsArt = BearbeitungsArt.Rabattgruppen Then
 			If EvrovanMsgBox.Show("Sie beabsichtigen alle Rabattgruppen des Händlers: " & m_HKZ & " zu löschen",
-										MsgBoxStyle.YesNo, "Löschen", "Abbrechen", "Warengruppen eines Händlers löschen") = EvrovanMsgBoxResult.Yes Then
-				RunSql("DELETE FROM RABATTGRUPPEN WHERE HKZ='" & Replace(m_HKZ, "'", "''") & "'")
+										MsgBoxStyle.YesNo, "Löschen", "Abbrechen", "Warengruppen eines Händlers löschen") = EvrovanMsgBoxResult.EvrovanYes Then
+				SqlConnector.RunSql("DELETE FROM RABATTGRUPPEN WHERE HKZ='" & Replace(m_HKZ, "'", "''") & "'")
 			End If
 		Else
 			MsgBox("Daten löschen - Aktives Control ist nicht zu ermitteln")
@@ -259,7 +259,7 @@ Partial Public Class Artikel_RabWarPreisZusch
 		grdRabattGruppenSpeichern()
 		If m_EkPreiseNeuberechnen Then
 			If EvrovanMsgBox.Show("Sollten Sie Änderungen an den Rabattgruppen vorgenommen haben, sollten Sie die EK Preise neu berechnen lassen. Dieser Vorgang kann bis zu 10 Minuten dauern",
-						MsgBoxStyle.YesNo, "Ek Preise berechnen", "nicht berechnen", "Artikel EK Preise") = EvrovanMsgBoxResult.Yes Then
+						MsgBoxStyle.YesNo, "Ek Preise berechnen", "nicht berechnen", "Artikel EK Preise") = EvrovanMsgBoxResult.EvrovanYes Then
 				Dim pr As Preise.Wartung
 
 				Me.Cursor = Cursors.WaitCursor
@@ -268,7 +268,7 @@ Partial Public Class Artikel_RabWarPreisZusch
         pr.EkPreiseRechnen()
         ' The count shown is the dealer's articles whose EK is not null or zero after the run. It
         ' is not the number of prices changed.
-        EvrovanMsgBox.Show(CLng(UtilInt.NZ(DCount("Nummer", "Artikel", "HKZ='" & Replace(m_HKZ, "'", "''") & "' AND isnull(EK,0)<>0"), 0)).ToString & " wurden berechnet", Nothing)
+        EvrovanMsgBox.Show(CLng(UtilInt.NZ(SqlConnector.DCount("Nummer", "Artikel", "HKZ='" & Replace(m_HKZ, "'", "''") & "' AND isnull(EK,0)<>0"), 0)).ToString & " wurden berechnet", Nothing)
         Me.Cursor = Cursors.Default
       End If
     End If
@@ -303,7 +303,7 @@ Partial Public Class Artikel_RabWarPreisZusch
   ''' already saved row does not clash with itself.
   ''' </summary>
   Private Function WarenPrüfenOk(ByVal Haupt As String, ByVal Unter As String, ByVal HKZ As String, ByVal Pk As Integer) As Boolean
-    Return UtilInt.NumLeer(DCount("Haupt", "Warengruppen", "PK<>" & Pk & " AND  Haupt='" & Replace(Haupt, "'", "''") & "' AND Unter='" & Replace(Unter, "'", "''") & "' AND HKZ='" & Replace(HKZ, "'", "''") & "'"))
+    Return UtilInt.NumLeer(SqlConnector.DCount("Haupt", "Warengruppen", "PK<>" & Pk & " AND  Haupt='" & Replace(Haupt, "'", "''") & "' AND Unter='" & Replace(Unter, "'", "''") & "' AND HKZ='" & Replace(HKZ, "'", "''") & "'"))
   End Function
 
   Private Sub grdWarengruppen_RowLeave(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdWarengruppen.RowLeave
@@ -467,26 +467,26 @@ Partial Public Class Artikel_RabWarPreisZusch
 
 			' Formats are matched to columns by field name. Fbez2 stays empty for every field.
 			Fbez = "HKZ" : Fbez2 = ""
-			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.String)
+			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.TypString)
 			FldFrmtColl.Add(FldFrmt)
 
 			Fbez = "Haupt" : Fbez2 = ""
-			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.String)
+			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.TypString)
 			FldFrmtColl.Add(FldFrmt)
 
 			Fbez = "Unter" : Fbez2 = ""
-			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.String)
+			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.TypString)
 			FldFrmtColl.Add(FldFrmt)
 
 			Fbez = "Bezeichnung" : Fbez2 = ""
-			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.String)
+			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.TypString)
 			FldFrmtColl.Add(FldFrmt)
 
 			xls.FeldFormatColl = FldFrmtColl
 			xls.NewWorkbook(Nothing)
       '31.03.09 Excel, Datagrids wurden nicht korrekt nach Excel übertragen. löschen, Verschieben von Spalten lässt Loch im Grid. Dadurch wurden
       '         Spalten in Excel nach vorn verschoben
-      xls.InvisibleColsColl = grdWarengruppen.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.Collection)
+      xls.InvisibleColsColl = grdWarengruppen.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.Name)
       xls.Export(GetDTFormGrd(grdWarengruppen), True)
       xls.Show()
 		End If
@@ -509,55 +509,55 @@ Partial Public Class Artikel_RabWarPreisZusch
 		If xls.CheckExcel = True Then
 
 			Fbez = "HKZ" : Fbez2 = ""
-			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.String)
+			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.TypString)
 			FldFrmtColl.Add(FldFrmt)
 
 			Fbez = "Nummer" : Fbez2 = ""
-			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.String)
+			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.TypString)
 			FldFrmtColl.Add(FldFrmt)
 
 			Fbez = "Bezeichnung" : Fbez2 = ""
-			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.String)
+			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.TypString)
 			FldFrmtColl.Add(FldFrmt)
 
 			' Fbez2 keeps the empty value from the field before.
 			Fbez = "RabattKz"
-			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.String)
+			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.TypString)
 			FldFrmtColl.Add(FldFrmt)
 
 			Fbez = "Rabatt"
-			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.Double)
+			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.TypDouble)
 			FldFrmtColl.Add(FldFrmt)
 
 			Fbez = "Prozent"
-			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.Double)
+			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.TypDouble)
 			FldFrmtColl.Add(FldFrmt)
 
 			Fbez = "Zuschlag"
-			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.Double)
+			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.TypDouble)
 			FldFrmtColl.Add(FldFrmt)
 
 			Fbez = "ZuschlagGruppe"
-			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.Double)
+			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.TypDouble)
 			FldFrmtColl.Add(FldFrmt)
 
 			Fbez = "Art"
-			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.Bool)
+			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.TypString)
 			FldFrmtColl.Add(FldFrmt)
 
 			Fbez = "ZuschlagKleinteile"
-			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.Double)
+			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.TypDouble)
 			FldFrmtColl.Add(FldFrmt)
 
 			Fbez = "ZuschlagGruppeKleinteile"
-			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.String)
+			FldFrmt = New ExcelConFeldFormat(Fbez, Fbez2, UtilDatentyp.TypString)
 			FldFrmtColl.Add(FldFrmt)
 
 			xls.FeldFormatColl = FldFrmtColl
 			xls.NewWorkbook(Nothing)
       '31.03.09 Excel, Datagrids wurden nicht korrekt nach Excel übertragen. löschen, Verschieben von Spalten lässt Loch im Grid. Dadurch wurden
       '         Spalten in Excel nach vorn verschoben
-      xls.InvisibleColsColl = grdRabattGruppen.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.Collection)
+      xls.InvisibleColsColl = grdRabattGruppen.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.Name)
       xls.Export(GetDTFormGrd(grdRabattGruppen), True)
       xls.Show()
 		End If

@@ -38,19 +38,19 @@ Partial Public Class Artikel_RabWarPreisZusch
     ' When CheckExcel fails nothing is exported, but the cursor is still reset below.
     If xls.CheckExcel() Then
       ' Format names must match the column names of the exported table.
-      Dim xlsfeldformat As New ExcelConFeldFormat("Nummer", "", UtilDatentyp.Zeichenkette)
+      Dim xlsfeldformat As New ExcelConFeldFormat("Nummer", "", UtilDatentyp.TypString)
       collxlsfeldformat.Add(xlsfeldformat)
-      xlsfeldformat = New ExcelConFeldFormat("Bezeichnung", "", UtilDatentyp.Zeichenkette)
+      xlsfeldformat = New ExcelConFeldFormat("Bezeichnung", "", UtilDatentyp.TypString)
       collxlsfeldformat.Add(xlsfeldformat)
-      xlsfeldformat = New ExcelConFeldFormat("Zuschlag", "", UtilDatentyp.Geldbetrag)
+      xlsfeldformat = New ExcelConFeldFormat("Zuschlag", "", UtilDatentyp.TypDouble)
       collxlsfeldformat.Add(xlsfeldformat)
-      xlsfeldformat = New ExcelConFeldFormat("KleinZuschlag", "", UtilDatentyp.Geldbetrag)
+      xlsfeldformat = New ExcelConFeldFormat("KleinZuschlag", "", UtilDatentyp.TypDouble)
       collxlsfeldformat.Add(xlsfeldformat)
       xls.FeldFormatColl = collxlsfeldformat
       xls.NewWorkbook()
 
       ' Columns hidden in the grid are left out of the workbook.
-      xls.InvisibleColsColl = grdZuschlagsgruppen.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.ColumnName)
+      xls.InvisibleColsColl = grdZuschlagsgruppen.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.Name)
       xls.Export(GetDTFormGrd(grdZuschlagsgruppen), True)
 
       xls.Show()
@@ -72,22 +72,22 @@ Partial Public Class Artikel_RabWarPreisZusch
 
     If xls.CheckExcel() Then
 
-      Dim xlsfeldformat As New ExcelConFeldFormat("Nummer", "", UtilDatentyp.Zeichenkette)
+      Dim xlsfeldformat As New ExcelConFeldFormat("Nummer", "", UtilDatentyp.TypString)
       collxlsfeldformat.Add(xlsfeldformat)
-      xlsfeldformat = New ExcelConFeldFormat("Bezeichnung", "", UtilDatentyp.Zeichenkette)
+      xlsfeldformat = New ExcelConFeldFormat("Bezeichnung", "", UtilDatentyp.TypString)
       collxlsfeldformat.Add(xlsfeldformat)
-      xlsfeldformat = New ExcelConFeldFormat("KalkualtionsSpanne", "", UtilDatentyp.Geldbetrag)
+      xlsfeldformat = New ExcelConFeldFormat("KalkualtionsSpanne", "", UtilDatentyp.TypDouble)
       collxlsfeldformat.Add(xlsfeldformat)
-      xlsfeldformat = New ExcelConFeldFormat("Rundung", "", UtilDatentyp.GanzeZahl)
+      xlsfeldformat = New ExcelConFeldFormat("Rundung", "", UtilDatentyp.TypInteger)
       collxlsfeldformat.Add(xlsfeldformat)
-      xlsfeldformat = New ExcelConFeldFormat("AufVK", "", UtilDatentyp.Bool)
+      xlsfeldformat = New ExcelConFeldFormat("AufVK", "", UtilDatentyp.TypString)
       collxlsfeldformat.Add(xlsfeldformat)
-      xlsfeldformat = New ExcelConFeldFormat("KalkualtionsArt", "", UtilDatentyp.GanzeZahl)
+      xlsfeldformat = New ExcelConFeldFormat("KalkualtionsArt", "", UtilDatentyp.TypInteger)
       collxlsfeldformat.Add(xlsfeldformat)
       xls.FeldFormatColl = collxlsfeldformat
       xls.NewWorkbook()
 
-      xls.InvisibleColsColl = grdPreisgruppen.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.ColumnName)
+      xls.InvisibleColsColl = grdPreisgruppen.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.Name)
       xls.Export(GetDTFormGrd(grdPreisgruppen), True)
 
       xls.Show()
@@ -141,7 +141,7 @@ Partial Public Class Artikel_RabWarPreisZusch
 
         grdWarengruppenSpeichern()
       Else
-        Basis.Forms.EvrovanMsgBox.Show("Achtung - Diese Warengrupoe / Unterwarengruppe ist bei diesem Händler bereits angelegt", EvrovanMsgBoxStyle.OkOnly, "Warenguppe bereits vorhanden")
+        Basis.Forms.EvrovanMsgBox.Show("Achtung - Diese Warengrupoe / Unterwarengruppe ist bei diesem Händler bereits angelegt", EvrovanMsgBoxStyle.ButtonOKOnly, "Warenguppe bereits vorhanden")
         ' Cancelling keeps the user on the row, so a duplicate group/subgroup for this dealer is
         ' never saved.
         e.Cancel = True
@@ -153,9 +153,9 @@ Partial Public Class Artikel_RabWarPreisZusch
     ' An empty dealer code means no dealer is chosen; deleting without one would have no dealer to
     ' limit it.
     If UtilString.IsStringLeer(m_HKZ) Then
-      Basis.Forms.EvrovanMsgBox.Show("Es wurde kein Händler ausgewählt - bereinigen nicht möglich", EvrovanMsgBoxStyle.OkOnly)
+      Basis.Forms.EvrovanMsgBox.Show("Es wurde kein Händler ausgewählt - bereinigen nicht möglich", EvrovanMsgBoxStyle.ButtonOKOnly)
     Else
-      If EvrovanMsgBox.Show("Artikel mit den entsprechenden Warengruppen", EvrovanMsgBoxStyle.YesNo, "Löschen", "Abbrechen", "Löschen") = EvrovanMsgBoxResult.Yes Then
+      If EvrovanMsgBox.Show("Artikel mit den entsprechenden Warengruppen", EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Abbrechen", "Löschen") = EvrovanMsgBoxResult.EvrovanYes Then
         ' The deletion is logged before it starts.
         ProgLog.Anlegen(ProgLog.EvrovanModul.Artikel, "Artikel löschen über Warengruppen bereinigen")
         Me.Cursor = Cursors.WaitCursor
@@ -169,7 +169,7 @@ Partial Public Class Artikel_RabWarPreisZusch
 
   Private Sub btnMarkieren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMarkieren.Click
     If UtilString.IsStringLeer(m_HKZ) Then
-      Basis.Forms.EvrovanMsgBox.Show("Es wurde kein Händler ausgewählt - Markieren / Demarkieren nicht möglich", EvrovanMsgBoxStyle.OkOnly)
+      Basis.Forms.EvrovanMsgBox.Show("Es wurde kein Händler ausgewählt - Markieren / Demarkieren nicht möglich", EvrovanMsgBoxStyle.ButtonOKOnly)
     Else
       ' The update covers every product group of the dealer, not only the visible rows; the button
       ' text names the action the next click performs.

@@ -123,7 +123,7 @@ Partial Class Artikel_RabWarPreisZusch
         Me.DatenMinus.Location = New System.Drawing.Point(36, 530)
         Me.DatenMinus.Name = "DatenMinus"
         Me.DatenMinus.Size = New System.Drawing.Size(26, 24)
-        Me.DatenMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal_16x16
+        Me.DatenMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.DatenMinus.EvrovanClickOnEnter = False
         Me.DatenMinus.EvrovanImageKey = "Minus"
         Me.DatenMinus.TabIndex = 12
@@ -136,7 +136,7 @@ Partial Class Artikel_RabWarPreisZusch
         Me.DatenPlus.Location = New System.Drawing.Point(4, 530)
         Me.DatenPlus.Name = "DatenPlus"
         Me.DatenPlus.Size = New System.Drawing.Size(26, 24)
-        Me.DatenPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal_16x16
+        Me.DatenPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.DatenPlus.EvrovanClickOnEnter = False
         Me.DatenPlus.EvrovanImageKey = "Plus"
         Me.DatenPlus.TabIndex = 11
@@ -222,7 +222,7 @@ Partial Class Artikel_RabWarPreisZusch
         Me.grdWarengruppen.EvrovanDGVColsNotInvisible = Nothing
         Me.grdWarengruppen.EvrovanDGVEditColumns = Nothing
         Me.grdWarengruppen.EvrovanDGVRegistryKey = "VorgabenForm_Warengruppen"
-        Me.grdWarengruppen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.DGV_Default_ComponentBased
+        Me.grdWarengruppen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdWarengruppen.TabIndex = 13
         '
         'tabRabattgruppen
@@ -246,7 +246,7 @@ Partial Class Artikel_RabWarPreisZusch
         Me.btnRabGruppeFilter.Location = New System.Drawing.Point(162, 13)
         Me.btnRabGruppeFilter.Name = "btnRabGruppeFilter"
         Me.btnRabGruppeFilter.Size = New System.Drawing.Size(26, 24)
-        Me.btnRabGruppeFilter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal_16x16
+        Me.btnRabGruppeFilter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnRabGruppeFilter.EvrovanClickOnEnter = False
         Me.btnRabGruppeFilter.EvrovanImageKey = "Filter"
         Me.btnRabGruppeFilter.TabIndex = 27
@@ -270,7 +270,7 @@ Partial Class Artikel_RabWarPreisZusch
         Me.tbxRabGrpSuchen.EvrovanDataBoundProzentBox = False
         Me.tbxRabGrpSuchen.EvrovanFormatEnabled = False
         Me.tbxRabGrpSuchen.EvrovanFormatString = "#,##0.00"
-        Me.tbxRabGrpSuchen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Generic
+        Me.tbxRabGrpSuchen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxRabGrpSuchen.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxRabGrpSuchen.EvrovanOnFocusTextSelected = False
         Me.tbxRabGrpSuchen.EvrovanProzentAusgabeAktivieren = False
@@ -335,7 +335,7 @@ Partial Class Artikel_RabWarPreisZusch
         Me.grdRabattGruppen.EvrovanDGVEditColumns = Nothing
         Me.grdRabattGruppen.EvrovanDGVEnableFilter = True
         Me.grdRabattGruppen.EvrovanDGVRegistryKey = "VorgabenForm_Rabattgruppen"
-        Me.grdRabattGruppen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.DGV_Default_ComponentBased
+        Me.grdRabattGruppen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdRabattGruppen.EvrovanDGVStyle = True
         Me.grdRabattGruppen.TabIndex = 14
         '
@@ -487,7 +487,7 @@ Partial Class Artikel_RabWarPreisZusch
         Me.grdZuschlagsgruppen.EvrovanDGVColsNotInvisible = Nothing
         Me.grdZuschlagsgruppen.EvrovanDGVEditColumns = Nothing
         Me.grdZuschlagsgruppen.EvrovanDGVRegistryKey = "VorgabenForm_ZuschlagGruppen"
-        Me.grdZuschlagsgruppen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.DGV_Default_ComponentBased
+        Me.grdZuschlagsgruppen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdZuschlagsgruppen.TabIndex = 13
         '
         'Zu_Nummer
@@ -575,7 +575,7 @@ Partial Class Artikel_RabWarPreisZusch
         Me.PreisgruppeKalk.Location = New System.Drawing.Point(6, 460)
         Me.PreisgruppeKalk.Name = "PreisgruppeKalk"
         Me.PreisgruppeKalk.Size = New System.Drawing.Size(105, 32)
-        Me.PreisgruppeKalk.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large_32x32
+        Me.PreisgruppeKalk.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.PreisgruppeKalk.EvrovanClickOnEnter = False
         Me.PreisgruppeKalk.EvrovanImageKey = "Bearbeiten"
         Me.PreisgruppeKalk.TabIndex = 14
@@ -601,7 +601,7 @@ Partial Class Artikel_RabWarPreisZusch
         Me.grdPreisgruppen.EvrovanDGVColsNotInvisible = Nothing
         Me.grdPreisgruppen.EvrovanDGVEditColumns = Nothing
         Me.grdPreisgruppen.EvrovanDGVRegistryKey = "VorgabenForm_Preisgruppen"
-        Me.grdPreisgruppen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.DGV_Default_ComponentBased
+        Me.grdPreisgruppen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdPreisgruppen.TabIndex = 13
         '
         'KalkulationsArt
@@ -707,7 +707,7 @@ Partial Class Artikel_RabWarPreisZusch
         Me.grdMengeneinheiten.EvrovanDGVColsNotInvisible = Nothing
         Me.grdMengeneinheiten.EvrovanDGVEditColumns = Nothing
         Me.grdMengeneinheiten.EvrovanDGVRegistryKey = "VorgabenForm_Mengeneinheiten"
-        Me.grdMengeneinheiten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.DGV_Default_ComponentBased
+        Me.grdMengeneinheiten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdMengeneinheiten.TabIndex = 12
         '
         'tabSynonyme
@@ -771,7 +771,7 @@ Partial Class Artikel_RabWarPreisZusch
         Me.grdSynonyme.EvrovanDGVColsNotInvisible = Nothing
         Me.grdSynonyme.EvrovanDGVEditColumns = Nothing
         Me.grdSynonyme.EvrovanDGVRegistryKey = "VorgabenForm_grdSynonyme"
-        Me.grdSynonyme.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.DGV_Default_ComponentBased
+        Me.grdSynonyme.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdSynonyme.TabIndex = 13
         '
         'tabRundungstabelle
@@ -835,7 +835,7 @@ Partial Class Artikel_RabWarPreisZusch
         Me.grdRundungstabelle.EvrovanDGVColsNotInvisible = Nothing
         Me.grdRundungstabelle.EvrovanDGVEditColumns = Nothing
         Me.grdRundungstabelle.EvrovanDGVRegistryKey = "VorgabenForm_grdRundungstabelle"
-        Me.grdRundungstabelle.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.DGV_Default_ComponentBased
+        Me.grdRundungstabelle.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdRundungstabelle.TabIndex = 14
         '
         'BSource
@@ -861,7 +861,7 @@ Partial Class Artikel_RabWarPreisZusch
         Me.btnExcel.Location = New System.Drawing.Point(538, 530)
         Me.btnExcel.Name = "btnExcel"
         Me.btnExcel.Size = New System.Drawing.Size(105, 32)
-        Me.btnExcel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large_32x32
+        Me.btnExcel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnExcel.EvrovanClickOnEnter = False
         Me.btnExcel.EvrovanImageKey = "Excel"
         Me.btnExcel.TabIndex = 15
@@ -878,7 +878,7 @@ Partial Class Artikel_RabWarPreisZusch
         Me.btnArtikelBereinigen.Location = New System.Drawing.Point(389, 530)
         Me.btnArtikelBereinigen.Name = "btnArtikelBereinigen"
         Me.btnArtikelBereinigen.Size = New System.Drawing.Size(124, 32)
-        Me.btnArtikelBereinigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Custom_24x24
+        Me.btnArtikelBereinigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnArtikelBereinigen.EvrovanClickOnEnter = False
         Me.btnArtikelBereinigen.EvrovanImageKey = "Minus"
         Me.btnArtikelBereinigen.TabIndex = 16
@@ -913,7 +913,7 @@ Partial Class Artikel_RabWarPreisZusch
         Me.splitArtikel_RabWarPreis.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.splitArtikel_RabWarPreis.EvrovanSCPanel2MinSize = 25
         Me.splitArtikel_RabWarPreis.EvrovanSCSplitterRegistryKey = "splitArtikel_RabWarPreis"
-        Me.splitArtikel_RabWarPreis.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.UserField
+        Me.splitArtikel_RabWarPreis.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.splitArtikel_RabWarPreis.EvrovanSplitterLineEnabled = True
         Me.splitArtikel_RabWarPreis.TabIndex = 16
         '
@@ -935,7 +935,7 @@ Partial Class Artikel_RabWarPreisZusch
         Me.btnMarkieren.Location = New System.Drawing.Point(85, 530)
         Me.btnMarkieren.Name = "btnMarkieren"
         Me.btnMarkieren.Size = New System.Drawing.Size(145, 24)
-        Me.btnMarkieren.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Custom_24x24
+        Me.btnMarkieren.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnMarkieren.EvrovanClickOnEnter = False
         Me.btnMarkieren.EvrovanImageKey = ""
         Me.btnMarkieren.TabIndex = 17
@@ -955,7 +955,7 @@ Partial Class Artikel_RabWarPreisZusch
         Me.EvrovanFormAutoBackColorEnabled = False
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = -264
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.UserField
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.Text = "Artikel"
         Me.tabDaten.ResumeLayout(False)
         Me.tabWarengruppen.ResumeLayout(False)

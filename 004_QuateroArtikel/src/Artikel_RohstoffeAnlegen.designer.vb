@@ -44,7 +44,7 @@ Partial Class Artikel_RohstoffeAnlegen
         Me.tbxGewicht.EvrovanDataBoundProzentBox = False
         Me.tbxGewicht.EvrovanFormatEnabled = False
         Me.tbxGewicht.EvrovanFormatString = "#,##0.000"
-        Me.tbxGewicht.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standard
+        Me.tbxGewicht.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxGewicht.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxGewicht.EvrovanOnFocusTextSelected = False
         Me.tbxGewicht.EvrovanProzentAusgabeAktivieren = False
@@ -61,7 +61,7 @@ Partial Class Artikel_RohstoffeAnlegen
         Me.tbxPreisBasis.EvrovanDataBoundProzentBox = False
         Me.tbxPreisBasis.EvrovanFormatEnabled = False
         Me.tbxPreisBasis.EvrovanFormatString = "#,##0.00"
-        Me.tbxPreisBasis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standard
+        Me.tbxPreisBasis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxPreisBasis.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxPreisBasis.EvrovanOnFocusTextSelected = False
         Me.tbxPreisBasis.EvrovanProzentAusgabeAktivieren = False

@@ -47,7 +47,7 @@ Public Class Artikel_RohstoffeAnlegen
         ' Saving is refused while HKZ or Bestellnr is empty; nothing is written and the dialog
         ' stays open.
         If UtilString.IsStringLeer(Me.HKZ) OrElse UtilString.IsStringLeer(Me.Bestellnr) Then
-            EvrovanMsgBox.Show("Speichern nicht möglich, es wurden keine HKZ oder Bestellnr angegeben", EvrovanMsgBoxStyle.Exclamation)
+            EvrovanMsgBox.Show("Speichern nicht möglich, es wurden keine HKZ oder Bestellnr angegeben", EvrovanMsgBoxStyle.PictureExclamation)
             Exit Sub
         End If
         Dim rohstoff As New Artikel_Rohstoffe_Verarbeiten(Me.HKZ, Me.Bestellnr)

@@ -20,17 +20,13 @@ Partial Public Class Artikel_Suchen
         End Set
     End Property
 
-    Public Property EkPreiseAnzeigen As Boolean
 
-    Public Property MaxArtikelInGrid() As Integer
 
     Public Sub ZurückSchalterEnable(ByVal Aktiviert As Boolean)
         btnSuchenZurück.Enabled = Aktiviert
     End Sub
 
-    Public Property SortWarenkorb() As Integer
 
-    Public Property m_MitVkZahlen As Boolean
 
     ''' <summary>
     ''' Resets the basket sort counter. IncSortWarenkorb then raises it by one per call, e.g. 0, 1,

@@ -84,7 +84,7 @@ Partial Public Class Artikel_Suchen
         ' Saved as "shown", i.e. the inverse of Panel1Collapsed, matching the negation used in
         ' Load.
         VorgabenVerwalten.globalVorgaben.Suche_NotizzettelAnzeigen = Not Me.ContainerVertikal.Panel1Collapsed
-        Basis.App.CloseForms(Basis.Forms.EvrovanFormModul.Artikel)
+        Basis.App.CloseForms(Basis.FormsCore.EvrovanFormModul.Artikel)
 
     End Sub
 
@@ -124,7 +124,7 @@ Partial Public Class Artikel_Suchen
 
         Me.Einstellungen.Image = Basis.App.Bilder.GetMenueImage("Einstellungen")
 
-        Me.m_progId = Artikel_DatenHandling.GetProgId()
+        Me.m_progId = SharedFunktionen.GetProgId()
 
         Me.m_ErgebnisFiltern = False
 
@@ -238,7 +238,7 @@ Partial Public Class Artikel_Suchen
 
         'Zunächst schaun, ob Controles gesetzt, die vorher in anderen Formen editiert wurden (Kopf Auftrag) 
 
-        Me.Suchbegriff.Text = NZ(SuchBegriff)
+        Me.Suchbegriff.Text = UtilString.NZ(SuchBegriff)
 
 
     End Sub
@@ -267,11 +267,11 @@ Partial Public Class Artikel_Suchen
 
         Me.m_MitVkZahlen = MitVkZahlen
 
-        Me.HKZ_Filter.Text = NZ(FilterHKZ)
+        Me.HKZ_Filter.Text = UtilString.NZ(FilterHKZ)
 
         ' Option Compare Text also matches "all" here; the value is cleared so no supplier is
         ' preselected as filter text.
-        If NZ(Me.HKZ_Filter.Text, "") = "ALL" Then
+        If UtilString.NZ(Me.HKZ_Filter.Text, "") = "ALL" Then
             Me.HKZ_Filter.Text = ""
         End If
 
@@ -302,7 +302,7 @@ Partial Public Class Artikel_Suchen
         ID_ArtikelDeepLink = oWaWiServices.GetDeepLink_ID("Benutzer<>'' AND Passwort<>'' AND Kundennummer<>''", False)
 
         If UtilInt.NumLeer(ID_ArtikelDeepLink) Then
-            EvrovanMsgBox.Show("Funktion wird von diesem Händler nicht unterstützt, bzw. es wurden keine Zugangsdaten hinterlegt", EvrovanMsgBoxStyle.Hinweis)
+            Basis.Forms.EvrovanMsgBox.Show("Funktion wird von diesem Händler nicht unterstützt, bzw. es wurden keine Zugangsdaten hinterlegt", Basis.Forms.EvrovanMsgBoxStyle.PictureInformation)
 
         Else
 
@@ -595,8 +595,8 @@ Partial Public Class Artikel_Suchen
 
             ' The text is captured at right-click time; the web search and deep link use this
             ' snapshot, not the text at menu click.
-            Me.m_InternetSuchBegriff = NZ(Me.Suchbegriff.textInhalt)
-            Me.m_SuchBestellnummer = NZ(Me.Suchbegriff.textInhalt)
+            Me.m_InternetSuchBegriff = UtilString.NZ(Me.Suchbegriff.textInhalt)
+            Me.m_SuchBestellnummer = UtilString.NZ(Me.Suchbegriff.textInhalt)
 
             Dim oPopUp As New Basis.Forms.PopUp(Me)
 
@@ -609,20 +609,20 @@ Partial Public Class Artikel_Suchen
             oPopUp.AddItem("Wiki", "", AddressOf popUp_SuchenWiki_Click)
             oPopUp.AddItemSeperator()
             oPopUp.AddItem("Suchen in:", "", AddressOf Einstellungen_Click)
-            oPopUp.AddItem("Bestellnummer", NZ(m_SuchOptionen(0), ""), AddressOf popUp_SuchFelderSetzen_Bestellnr_Click)
-            oPopUp.AddItem("Artikelnummer", NZ(m_SuchOptionen(1), ""), AddressOf popUp_SuchFelderSetzen_Artikelnr_Click)
-            oPopUp.AddItem("Matchcode", NZ(m_SuchOptionen(2), ""), AddressOf popUp_SuchFelderSetzen_Matchcode_Click)
-            oPopUp.AddItem("Kurztext 1", NZ(m_SuchOptionen(3), ""), AddressOf popUp_SuchFelderSetzen_Text1_Click)
-            oPopUp.AddItem("Kurztext 2", NZ(m_SuchOptionen(4), ""), AddressOf popUp_SuchFelderSetzen_Text2_Click)
-            oPopUp.AddItem("Kurztext 3", NZ(m_SuchOptionen(5), ""), AddressOf popUp_SuchFelderSetzen_Text3_Click)
-            oPopUp.AddItem("Euro Artikelnummer", NZ(m_SuchOptionen(6), ""), AddressOf popUp_SuchFelderSetzen_EuroArtikelNr_Click)
-            oPopUp.AddItem("Alternative Artikelnummer", NZ(m_SuchOptionen(7), ""), AddressOf popUp_SuchFelderSetzen_AlternativeArtikelNr_Click)
+            oPopUp.AddItem("Bestellnummer", UtilString.NZ(m_SuchOptionen(0), ""), AddressOf popUp_SuchFelderSetzen_Bestellnr_Click)
+            oPopUp.AddItem("Artikelnummer", UtilString.NZ(m_SuchOptionen(1), ""), AddressOf popUp_SuchFelderSetzen_Artikelnr_Click)
+            oPopUp.AddItem("Matchcode", UtilString.NZ(m_SuchOptionen(2), ""), AddressOf popUp_SuchFelderSetzen_Matchcode_Click)
+            oPopUp.AddItem("Kurztext 1", UtilString.NZ(m_SuchOptionen(3), ""), AddressOf popUp_SuchFelderSetzen_Text1_Click)
+            oPopUp.AddItem("Kurztext 2", UtilString.NZ(m_SuchOptionen(4), ""), AddressOf popUp_SuchFelderSetzen_Text2_Click)
+            oPopUp.AddItem("Kurztext 3", UtilString.NZ(m_SuchOptionen(5), ""), AddressOf popUp_SuchFelderSetzen_Text3_Click)
+            oPopUp.AddItem("Euro Artikelnummer", UtilString.NZ(m_SuchOptionen(6), ""), AddressOf popUp_SuchFelderSetzen_EuroArtikelNr_Click)
+            oPopUp.AddItem("Alternative Artikelnummer", UtilString.NZ(m_SuchOptionen(7), ""), AddressOf popUp_SuchFelderSetzen_AlternativeArtikelNr_Click)
             oPopUp.AddItemSeperator()
-            oPopUp.AddItem("Suchfenster nur einmal aktualisieren", NZ(m_SuchOptionen(8), ""), AddressOf popUp_DatenAufEinmalBereitstellen_Click)
-            oPopUp.AddItem("maximal   100 Artikel finden", NZ(m_SuchOptionen(9), ""), AddressOf popUp_max100_Click)
-            oPopUp.AddItem("maximal  3000 Artikel finden", NZ(m_SuchOptionen(10), ""), AddressOf popUp_max3000_Click)
-            oPopUp.AddItem("maximal  5000 Artikel finden", NZ(m_SuchOptionen(11), ""), AddressOf popUp_max5000_Click)
-            oPopUp.AddItem("maximal 10000 Artikel finden", NZ(m_SuchOptionen(12), ""), AddressOf popUp_max10000_Click)
+            oPopUp.AddItem("Suchfenster nur einmal aktualisieren", UtilString.NZ(m_SuchOptionen(8), ""), AddressOf popUp_DatenAufEinmalBereitstellen_Click)
+            oPopUp.AddItem("maximal   100 Artikel finden", UtilString.NZ(m_SuchOptionen(9), ""), AddressOf popUp_max100_Click)
+            oPopUp.AddItem("maximal  3000 Artikel finden", UtilString.NZ(m_SuchOptionen(10), ""), AddressOf popUp_max3000_Click)
+            oPopUp.AddItem("maximal  5000 Artikel finden", UtilString.NZ(m_SuchOptionen(11), ""), AddressOf popUp_max5000_Click)
+            oPopUp.AddItem("maximal 10000 Artikel finden", UtilString.NZ(m_SuchOptionen(12), ""), AddressOf popUp_max10000_Click)
             oPopUp.AddItem("Notizzettel", "", AddressOf popUp_Notizzettel_Click)
 
             oPopUp.Show()
@@ -654,7 +654,7 @@ Partial Public Class Artikel_Suchen
         If m_NurEinArtikelWählbar _
             AndAlso Me.grdArtikelÜbernehmen.RowCount > 0 Then
 
-            EvrovanMsgBox.Show("Bei der kleinen Suche können Sie nur einen Artikel Übernehmen", EvrovanMsgBoxStyle.OK)
+            Basis.Forms.EvrovanMsgBox.Show("Bei der kleinen Suche können Sie nur einen Artikel Übernehmen", Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly)
 
 
         Else
@@ -678,9 +678,9 @@ Partial Public Class Artikel_Suchen
         ' A notepad header must be chosen or created before articles can be added; an empty UGSID
         ' is rejected next.
         If Basis.Datentypen.UtilInt.NumLeer(Me.m_NotizKopfId) Then
-            EvrovanMsgBox.Show("Bitte wähen Sie einen bestehenden Notizzettel oder legen mit dem + eine neue Notiz an", EvrovanMsgBoxStyle.Warnung)
+            Basis.Forms.EvrovanMsgBox.Show("Bitte wähen Sie einen bestehenden Notizzettel oder legen mit dem + eine neue Notiz an", Basis.Forms.EvrovanMsgBoxStyle.PictureExclamation)
         ElseIf Basis.Datentypen.UtilInt.NumLeer(UGSID) Then
-            EvrovanMsgBox.Show("Es wurde kein gültiger Artikel in den Notizzettel gezogen, bitte versuchen Sie es erneut", EvrovanMsgBoxStyle.Warnung)
+            Basis.Forms.EvrovanMsgBox.Show("Es wurde kein gültiger Artikel in den Notizzettel gezogen, bitte versuchen Sie es erneut", Basis.Forms.EvrovanMsgBoxStyle.PictureExclamation)
 
         Else
             Dim oArtikelSuche As New ArtikelSuche
@@ -727,7 +727,7 @@ Partial Public Class Artikel_Suchen
 
         ' Option Compare Text makes this comparison case-insensitive. "NOTIZ" marks a drag from
         ' the notepad; any other text is read as an ArtikelUGS ID.
-        If NZ(e.Data.GetData(DataFormats.Text), 0) = "NOTIZ" Then
+        If UtilString.NZ(e.Data.GetData(DataFormats.Text), 0) = "NOTIZ" Then
             EinenArtikelAusNotizBlockÜbertragen()
 
         Else

@@ -116,7 +116,7 @@ Partial Public Class Artikel_Suchen
         Else
             InfoLeisteSetzen("Suche beendet in " & DateDiff(DateInterval.Second, dtSuchStart, Now) & " Sekunden.")
         End If
-        EvrovanMsgBox.Show("Sollte Ihr gesuchter Artikel nicht angezeigt worden sein, klicken Sie bitte einfach rechts neben dem Suchfeld auf den Schalter mit dem Pfeil nach unten", EvrovanMsgBoxStyle.Information, "Heinweis zur Suche", "", "Artikel_Suchen", "SuchenHinweis")
+        EvrovanMsgBox.Show("Sollte Ihr gesuchter Artikel nicht angezeigt worden sein, klicken Sie bitte einfach rechts neben dem Suchfeld auf den Schalter mit dem Pfeil nach unten", EvrovanMsgBoxStyle.PictureInformation, "Heinweis zur Suche", "", "Artikel_Suchen", "SuchenHinweis")
         ' Callers set this again before each search.
         m_NeuerSuchVorgang = False
     End Sub
@@ -173,7 +173,7 @@ Partial Public Class Artikel_Suchen
 
 
     Private Sub Einstellungen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Einstellungen.Click
-        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Artikel, "Finden", True, Nothing, VorgabeBaumConfigFile.Standard)
+        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Artikel, "Finden", True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
         ' Defaults are re-read after the dialog so changed settings apply at once.
         VorgabenVerwalten.globalVorgabenNachlesen()
     End Sub
@@ -471,7 +471,7 @@ Partial Public Class Artikel_Suchen
     ''' grid is then refreshed without a new search.
     ''' </summary>
     Protected Sub popUp_AlleAuswählen_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim g As New Globals
+        Dim g As New Basis.Globals
         Dim u As String = "UPDATE ArtikelUGS SET Uebernehmen=1, Menge=1 WHERE ArtikelUGS.ProgID='" & Replace(g.ProgID, "'", "''") & "'"
         DatenHandling_Tools.SqlConnector.RunSql(u)
         SucheStarten(, True)
@@ -483,7 +483,7 @@ Partial Public Class Artikel_Suchen
     ''' searching.
     ''' </summary>
     Protected Sub popUp_KeinenAuswählen_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim g As New Globals
+        Dim g As New Basis.Globals
         Dim u As String = "UPDATE ArtikelUGS SET Uebernehmen=0, Menge=0 WHERE ArtikelUGS.ProgID='" & Replace(g.ProgID, "'", "''") & "'"
         DatenHandling_Tools.SqlConnector.RunSql(u)
         SucheStarten(, True)
@@ -530,7 +530,7 @@ Partial Public Class Artikel_Suchen
             grdArtikel_WerteLesen()
 
         Else
-            EvrovanMsgBox.Show("Es wurde keine Makro oder Zeile selektiert", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Es wurde keine Makro oder Zeile selektiert", EvrovanMsgBoxStyle.ButtonOKOnly)
 
         End If
 

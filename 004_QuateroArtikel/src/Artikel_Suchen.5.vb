@@ -59,7 +59,7 @@ Partial Public Class Artikel_Suchen
 
         ' Yes deletes only the current basket position (m_UgsID). Any other answer, including
         ' closing the box, empties the whole basket.
-        If Basis.Forms.EvrovanMsgBox.Show("Warenkorb Löschen", Basis.Forms.EvrovanMsgBoxStyle.YesNo, "aktuelle Position löschen", "kompletten Warenkorb löschen", "Löschen") = MsgBoxResult.Yes Then
+        If Basis.Forms.EvrovanMsgBox.Show("Warenkorb Löschen", Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "aktuelle Position löschen", "kompletten Warenkorb löschen", "Löschen") = MsgBoxResult.Yes Then
             artikelUGS.ArtikelUGSSelektionLöschen(m_UgsID)
         Else
             artikelUGS.ArtikelUGSSelektionLöschen()
@@ -358,7 +358,7 @@ Partial Public Class Artikel_Suchen
                 Dim ergebnis As Boolean = Basis.App.AccessApplication.Run("Artikel_EvrovanWarenkorbErzeugen", m_CurrentSuchErgebnisForm.ID_ArtikelDeepLink)
             End If
         Else
-            Call Basis.Forms.EvrovanMsgBox.Show("Bitte wählen Sie zuerst einen Händler", , "IDS Händler wählen")
+            Call Basis.Forms.EvrovanMsgBox.Show("Bitte wählen Sie zuerst einen Händler", Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly, "IDS Händler wählen")
         End If
     End Sub
     Private Sub btnWarenKorbAktualisieren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -178,7 +178,7 @@ Partial Class Artikel_Suchen
         Me.btnSucheStoppen.Location = New System.Drawing.Point(627, 21)
         Me.btnSucheStoppen.Name = "btnSucheStoppen"
         Me.btnSucheStoppen.Size = New System.Drawing.Size(26, 24)
-        Me.btnSucheStoppen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.btnSucheStoppen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSucheStoppen.EvrovanClickOnEnter = True
         Me.btnSucheStoppen.EvrovanImageKey = "Loeschen"
         Me.btnSucheStoppen.TabIndex = 64
@@ -268,7 +268,7 @@ Partial Class Artikel_Suchen
         Me.Suchbegriff.EvrovanDataBoundProzentBox = False
         Me.Suchbegriff.EvrovanFormatEnabled = False
         Me.Suchbegriff.EvrovanFormatString = "#,##0.00"
-        Me.Suchbegriff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Numerisch
+        Me.Suchbegriff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Suchbegriff.EvrovanOnFocusCursorOnTextEnd = False
         Me.Suchbegriff.EvrovanOnFocusTextSelected = True
         Me.Suchbegriff.EvrovanProzentAusgabeAktivieren = False
@@ -284,7 +284,7 @@ Partial Class Artikel_Suchen
         Me.btnSuchen.Location = New System.Drawing.Point(566, 21)
         Me.btnSuchen.Name = "btnSuchen"
         Me.btnSuchen.Size = New System.Drawing.Size(26, 24)
-        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSuchen.EvrovanClickOnEnter = True
         Me.btnSuchen.EvrovanImageKey = "SuchenWeiter"
         Me.btnSuchen.TabIndex = 25
@@ -299,7 +299,7 @@ Partial Class Artikel_Suchen
         Me.btnSuchenZurück.Location = New System.Drawing.Point(596, 21)
         Me.btnSuchenZurück.Name = "btnSuchenZurück"
         Me.btnSuchenZurück.Size = New System.Drawing.Size(26, 24)
-        Me.btnSuchenZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.btnSuchenZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSuchenZurück.EvrovanClickOnEnter = True
         Me.btnSuchenZurück.EvrovanImageKey = "SuchenZurueck"
         Me.btnSuchenZurück.TabIndex = 26
@@ -464,7 +464,7 @@ Partial Class Artikel_Suchen
         Me.EkBis_Filter.EvrovanDataBoundProzentBox = False
         Me.EkBis_Filter.EvrovanFormatEnabled = True
         Me.EkBis_Filter.EvrovanFormatString = "#,##0.00"
-        Me.EkBis_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Numerisch
+        Me.EkBis_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.EkBis_Filter.EvrovanOnFocusCursorOnTextEnd = False
         Me.EkBis_Filter.EvrovanOnFocusTextSelected = False
         Me.EkBis_Filter.EvrovanProzentAusgabeAktivieren = False
@@ -480,7 +480,7 @@ Partial Class Artikel_Suchen
         Me.EKVon_Filter.EvrovanDataBoundProzentBox = False
         Me.EKVon_Filter.EvrovanFormatEnabled = True
         Me.EKVon_Filter.EvrovanFormatString = "#,##0.00"
-        Me.EKVon_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Numerisch
+        Me.EKVon_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.EKVon_Filter.EvrovanOnFocusCursorOnTextEnd = False
         Me.EKVon_Filter.EvrovanOnFocusTextSelected = False
         Me.EKVon_Filter.EvrovanProzentAusgabeAktivieren = False
@@ -519,7 +519,7 @@ Partial Class Artikel_Suchen
         Me.btnFilterLöschen.Location = New System.Drawing.Point(10, 484)
         Me.btnFilterLöschen.Name = "btnFilterLöschen"
         Me.btnFilterLöschen.Size = New System.Drawing.Size(153, 24)
-        Me.btnFilterLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.mittel
+        Me.btnFilterLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnFilterLöschen.EvrovanClickOnEnter = False
         Me.btnFilterLöschen.EvrovanImageKey = ""
         Me.btnFilterLöschen.TabIndex = 67
@@ -580,7 +580,7 @@ Partial Class Artikel_Suchen
         Me.ArtikelNummer_Filter.EvrovanDataBoundProzentBox = False
         Me.ArtikelNummer_Filter.EvrovanFormatEnabled = False
         Me.ArtikelNummer_Filter.EvrovanFormatString = ""
-        Me.ArtikelNummer_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Numerisch
+        Me.ArtikelNummer_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.ArtikelNummer_Filter.EvrovanOnFocusCursorOnTextEnd = False
         Me.ArtikelNummer_Filter.EvrovanOnFocusTextSelected = False
         Me.ArtikelNummer_Filter.EvrovanProzentAusgabeAktivieren = False
@@ -652,7 +652,7 @@ Partial Class Artikel_Suchen
         Me.Matchcode_Filter.EvrovanDataBoundProzentBox = False
         Me.Matchcode_Filter.EvrovanFormatEnabled = False
         Me.Matchcode_Filter.EvrovanFormatString = ""
-        Me.Matchcode_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Numerisch
+        Me.Matchcode_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Matchcode_Filter.EvrovanOnFocusCursorOnTextEnd = False
         Me.Matchcode_Filter.EvrovanOnFocusTextSelected = False
         Me.Matchcode_Filter.EvrovanProzentAusgabeAktivieren = False
@@ -679,7 +679,7 @@ Partial Class Artikel_Suchen
         Me.Bestellnummer_Filter.EvrovanDataBoundProzentBox = False
         Me.Bestellnummer_Filter.EvrovanFormatEnabled = False
         Me.Bestellnummer_Filter.EvrovanFormatString = ""
-        Me.Bestellnummer_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Numerisch
+        Me.Bestellnummer_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Bestellnummer_Filter.EvrovanOnFocusCursorOnTextEnd = False
         Me.Bestellnummer_Filter.EvrovanOnFocusTextSelected = False
         Me.Bestellnummer_Filter.EvrovanProzentAusgabeAktivieren = False
@@ -706,7 +706,7 @@ Partial Class Artikel_Suchen
         Me.Kurztext_Filter.EvrovanDataBoundProzentBox = False
         Me.Kurztext_Filter.EvrovanFormatEnabled = False
         Me.Kurztext_Filter.EvrovanFormatString = ""
-        Me.Kurztext_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Numerisch
+        Me.Kurztext_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Kurztext_Filter.EvrovanOnFocusCursorOnTextEnd = False
         Me.Kurztext_Filter.EvrovanOnFocusTextSelected = False
         Me.Kurztext_Filter.EvrovanProzentAusgabeAktivieren = False
@@ -733,7 +733,7 @@ Partial Class Artikel_Suchen
         Me.PreisBis_Filter.EvrovanDataBoundProzentBox = False
         Me.PreisBis_Filter.EvrovanFormatEnabled = True
         Me.PreisBis_Filter.EvrovanFormatString = "#,##0.00"
-        Me.PreisBis_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Numerisch
+        Me.PreisBis_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.PreisBis_Filter.EvrovanOnFocusCursorOnTextEnd = False
         Me.PreisBis_Filter.EvrovanOnFocusTextSelected = False
         Me.PreisBis_Filter.EvrovanProzentAusgabeAktivieren = False
@@ -749,7 +749,7 @@ Partial Class Artikel_Suchen
         Me.PreisVon_Filter.EvrovanDataBoundProzentBox = False
         Me.PreisVon_Filter.EvrovanFormatEnabled = True
         Me.PreisVon_Filter.EvrovanFormatString = "#,##0.00"
-        Me.PreisVon_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Numerisch
+        Me.PreisVon_Filter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.PreisVon_Filter.EvrovanOnFocusCursorOnTextEnd = False
         Me.PreisVon_Filter.EvrovanOnFocusTextSelected = False
         Me.PreisVon_Filter.EvrovanProzentAusgabeAktivieren = False
@@ -928,7 +928,7 @@ Partial Class Artikel_Suchen
         Me.btnAnsicht_Händler.Location = New System.Drawing.Point(95, 18)
         Me.btnAnsicht_Händler.Name = "btnAnsicht_Händler"
         Me.btnAnsicht_Händler.Size = New System.Drawing.Size(26, 24)
-        Me.btnAnsicht_Händler.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.btnAnsicht_Händler.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAnsicht_Händler.EvrovanClickOnEnter = False
         Me.btnAnsicht_Händler.EvrovanImageKey = ""
         Me.btnAnsicht_Händler.TabIndex = 28
@@ -951,7 +951,7 @@ Partial Class Artikel_Suchen
         Me.btnAnsicht_Liste.Location = New System.Drawing.Point(39, 18)
         Me.btnAnsicht_Liste.Name = "btnAnsicht_Liste"
         Me.btnAnsicht_Liste.Size = New System.Drawing.Size(26, 24)
-        Me.btnAnsicht_Liste.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.btnAnsicht_Liste.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAnsicht_Liste.EvrovanClickOnEnter = False
         Me.btnAnsicht_Liste.EvrovanImageKey = "Listenansicht"
         Me.btnAnsicht_Liste.TabIndex = 3
@@ -964,7 +964,7 @@ Partial Class Artikel_Suchen
         Me.btnAnsicht_Spalten.Location = New System.Drawing.Point(11, 18)
         Me.btnAnsicht_Spalten.Name = "btnAnsicht_Spalten"
         Me.btnAnsicht_Spalten.Size = New System.Drawing.Size(26, 24)
-        Me.btnAnsicht_Spalten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.btnAnsicht_Spalten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAnsicht_Spalten.EvrovanClickOnEnter = False
         Me.btnAnsicht_Spalten.EvrovanImageKey = "Spaltenansicht"
         Me.btnAnsicht_Spalten.TabIndex = 1
@@ -977,7 +977,7 @@ Partial Class Artikel_Suchen
         Me.btnAnsicht_Einzel.Location = New System.Drawing.Point(67, 18)
         Me.btnAnsicht_Einzel.Name = "btnAnsicht_Einzel"
         Me.btnAnsicht_Einzel.Size = New System.Drawing.Size(26, 24)
-        Me.btnAnsicht_Einzel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.btnAnsicht_Einzel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAnsicht_Einzel.EvrovanClickOnEnter = False
         Me.btnAnsicht_Einzel.EvrovanImageKey = "Einzelansicht"
         Me.btnAnsicht_Einzel.TabIndex = 2
@@ -991,7 +991,7 @@ Partial Class Artikel_Suchen
         Me.btnSpeichern.Location = New System.Drawing.Point(920, 686)
         Me.btnSpeichern.Name = "btnSpeichern"
         Me.btnSpeichern.Size = New System.Drawing.Size(167, 32)
-        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.mittel
+        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnSpeichern.EvrovanClickOnEnter = False
         Me.btnSpeichern.EvrovanImageKey = "PfeilRechts"
         Me.btnSpeichern.TabIndex = 65
@@ -1007,7 +1007,7 @@ Partial Class Artikel_Suchen
         Me.btnWarenkorbsenden.Location = New System.Drawing.Point(199, 2)
         Me.btnWarenkorbsenden.Name = "btnWarenkorbsenden"
         Me.btnWarenkorbsenden.Size = New System.Drawing.Size(26, 24)
-        Me.btnWarenkorbsenden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.btnWarenkorbsenden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnWarenkorbsenden.EvrovanClickOnEnter = False
         Me.btnWarenkorbsenden.EvrovanImageKey = "PfeilBogen"
         Me.btnWarenkorbsenden.TabIndex = 64
@@ -1050,7 +1050,7 @@ Partial Class Artikel_Suchen
         Me.ContainerHorizontal.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.ContainerHorizontal.EvrovanSCPanel2MinSize = 25
         Me.ContainerHorizontal.EvrovanSCSplitterRegistryKey = "ArtikelSuche_HrizontalSplitter"
-        Me.ContainerHorizontal.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.keinesspeichern
+        Me.ContainerHorizontal.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.ContainerHorizontal.EvrovanSplitterLineEnabled = True
         Me.ContainerHorizontal.TabIndex = 64
         '
@@ -1089,7 +1089,7 @@ Partial Class Artikel_Suchen
         Me.ContainerVertikal.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.ContainerVertikal.EvrovanSCPanel2MinSize = 25
         Me.ContainerVertikal.EvrovanSCSplitterRegistryKey = "ArtikelSucher_VertikalSplitter"
-        Me.ContainerVertikal.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.keinesspeichern
+        Me.ContainerVertikal.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.ContainerVertikal.EvrovanSplitterLineEnabled = True
         Me.ContainerVertikal.TabIndex = 65
         '
@@ -1099,7 +1099,7 @@ Partial Class Artikel_Suchen
         Me.btnNotizDazu.Location = New System.Drawing.Point(404, 4)
         Me.btnNotizDazu.Name = "btnNotizDazu"
         Me.btnNotizDazu.Size = New System.Drawing.Size(26, 24)
-        Me.btnNotizDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.btnNotizDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnNotizDazu.EvrovanClickOnEnter = False
         Me.btnNotizDazu.EvrovanImageKey = ""
         Me.btnNotizDazu.TabIndex = 63
@@ -1112,7 +1112,7 @@ Partial Class Artikel_Suchen
         Me.btnNotizWeg.Location = New System.Drawing.Point(433, 4)
         Me.btnNotizWeg.Name = "btnNotizWeg"
         Me.btnNotizWeg.Size = New System.Drawing.Size(26, 24)
-        Me.btnNotizWeg.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.btnNotizWeg.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnNotizWeg.EvrovanClickOnEnter = False
         Me.btnNotizWeg.EvrovanImageKey = ""
         Me.btnNotizWeg.TabIndex = 62
@@ -1266,7 +1266,7 @@ Partial Class Artikel_Suchen
         Me.grdNotizZettel.EvrovanDGVDefaultColumns.Add(DgDefColNotizzettelArtikelID)
         Me.grdNotizZettel.EvrovanDGVEditColumns = Nothing
         Me.grdNotizZettel.EvrovanDGVRegistryKey = "grdArtikelNotizGrosseSuche"
-        Me.grdNotizZettel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.keinesspeichern
+        Me.grdNotizZettel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdNotizZettel.TabIndex = 59
         '
         'chkIDS
@@ -1286,7 +1286,7 @@ Partial Class Artikel_Suchen
         Me.btnZeileRunter.Location = New System.Drawing.Point(370, 3)
         Me.btnZeileRunter.Name = "btnZeileRunter"
         Me.btnZeileRunter.Size = New System.Drawing.Size(26, 24)
-        Me.btnZeileRunter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.btnZeileRunter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnZeileRunter.EvrovanClickOnEnter = False
         Me.btnZeileRunter.EvrovanImageKey = "PfeilNachUnten"
         Me.btnZeileRunter.TabIndex = 63
@@ -1300,7 +1300,7 @@ Partial Class Artikel_Suchen
         Me.btnZeileHoch.Location = New System.Drawing.Point(343, 3)
         Me.btnZeileHoch.Name = "btnZeileHoch"
         Me.btnZeileHoch.Size = New System.Drawing.Size(26, 24)
-        Me.btnZeileHoch.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.btnZeileHoch.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnZeileHoch.EvrovanClickOnEnter = False
         Me.btnZeileHoch.EvrovanImageKey = "PfeilNachOben"
         Me.btnZeileHoch.TabIndex = 62
@@ -1313,7 +1313,7 @@ Partial Class Artikel_Suchen
         Me.btnWarenKorbLöschen.Location = New System.Drawing.Point(397, 3)
         Me.btnWarenKorbLöschen.Name = "btnWarenKorbLöschen"
         Me.btnWarenKorbLöschen.Size = New System.Drawing.Size(26, 24)
-        Me.btnWarenKorbLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.btnWarenKorbLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnWarenKorbLöschen.EvrovanClickOnEnter = False
         Me.btnWarenKorbLöschen.EvrovanImageKey = ""
         Me.btnWarenKorbLöschen.TabIndex = 61
@@ -1451,7 +1451,7 @@ Partial Class Artikel_Suchen
         Me.grdArtikelÜbernehmen.EvrovanDGVDefaultColumns.Add(DgDefIXgrdArtikelÜbernehmenSortierung)
         Me.grdArtikelÜbernehmen.EvrovanDGVEditColumns = Nothing
         Me.grdArtikelÜbernehmen.EvrovanDGVRegistryKey = "grdArtikelÜbernahmeGroßeSuche"
-        Me.grdArtikelÜbernehmen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.keinesspeichern
+        Me.grdArtikelÜbernehmen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdArtikelÜbernehmen.TabIndex = 58
         '
         'EvrovanDataGridView1
@@ -1548,7 +1548,7 @@ Partial Class Artikel_Suchen
         Me.EvrovanDataGridView1.EvrovanDGVDefaultColumns.Add(DgDefIXgrdArtikelNotizgrosseSucheLager)
         Me.EvrovanDataGridView1.EvrovanDGVEditColumns = Nothing
         Me.EvrovanDataGridView1.EvrovanDGVRegistryKey = "grdArtikelNotizGrosseSuche"
-        Me.EvrovanDataGridView1.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.keinesspeichern
+        Me.EvrovanDataGridView1.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.EvrovanDataGridView1.TabIndex = 59
         '
         'InfoLeiste
@@ -1580,7 +1580,7 @@ Partial Class Artikel_Suchen
         Me.Name = "Artikel_Suchen"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = -403
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.Forms.UtilFormWindowSaveOption.PositionGroesseSpeichern
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.Forms.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.grpSuchen.ResumeLayout(False)
         Me.grpSuchen.PerformLayout()
         CType(Me.nudMakroMulti, System.ComponentModel.ISupportInitialize).EndInit()

@@ -305,7 +305,7 @@ Partial Class Artikel_Suchen_Einzel
         Me.grdArtikel.EvrovanDGVDefaultColumns.Add(DefaultCol25)
         Me.grdArtikel.EvrovanDGVEditColumns = Nothing
         Me.grdArtikel.EvrovanDGVRegistryKey = "grdArtikelGrosseSuche_Einzel"
-        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.AllesSpeichern
+        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdArtikel.EvrovanDGVStyle = True
         Me.grdArtikel.TabIndex = 57
         '
@@ -354,7 +354,7 @@ Partial Class Artikel_Suchen_Einzel
         Me.RevNummer.EvrovanDataBoundProzentBox = False
         Me.RevNummer.EvrovanFormatEnabled = False
         Me.RevNummer.EvrovanFormatString = "#,##0.00"
-        Me.RevNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AutoTok
+        Me.RevNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.RevNummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.RevNummer.EvrovanProzentAusgabeAktivieren = False
         Me.RevNummer.EvrovanProzentText = "0,00000"
@@ -441,7 +441,7 @@ Partial Class Artikel_Suchen_Einzel
         Me.Text3.EvrovanDataBoundProzentBox = False
         Me.Text3.EvrovanFormatEnabled = False
         Me.Text3.EvrovanFormatString = "#,##0.00"
-        Me.Text3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AutoTok
+        Me.Text3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Text3.EvrovanOnFocusCursorOnTextEnd = False
         Me.Text3.EvrovanProzentAusgabeAktivieren = False
         Me.Text3.EvrovanProzentText = "0,00000"
@@ -458,7 +458,7 @@ Partial Class Artikel_Suchen_Einzel
         Me.Text2.EvrovanDataBoundProzentBox = False
         Me.Text2.EvrovanFormatEnabled = False
         Me.Text2.EvrovanFormatString = "#,##0.00"
-        Me.Text2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AutoTok
+        Me.Text2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Text2.EvrovanOnFocusCursorOnTextEnd = False
         Me.Text2.EvrovanProzentAusgabeAktivieren = False
         Me.Text2.EvrovanProzentText = "0,00000"
@@ -475,7 +475,7 @@ Partial Class Artikel_Suchen_Einzel
         Me.Text1.EvrovanDataBoundProzentBox = False
         Me.Text1.EvrovanFormatEnabled = False
         Me.Text1.EvrovanFormatString = "#,##0.00"
-        Me.Text1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AutoTok
+        Me.Text1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Text1.EvrovanOnFocusCursorOnTextEnd = False
         Me.Text1.EvrovanProzentAusgabeAktivieren = False
         Me.Text1.EvrovanProzentText = "0,00000"
@@ -492,7 +492,7 @@ Partial Class Artikel_Suchen_Einzel
         Me.MatchCode.EvrovanDataBoundProzentBox = False
         Me.MatchCode.EvrovanFormatEnabled = False
         Me.MatchCode.EvrovanFormatString = "#,##0.00"
-        Me.MatchCode.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AutoTok
+        Me.MatchCode.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.MatchCode.EvrovanOnFocusCursorOnTextEnd = False
         Me.MatchCode.EvrovanProzentAusgabeAktivieren = False
         Me.MatchCode.EvrovanProzentText = "0,00000"
@@ -509,7 +509,7 @@ Partial Class Artikel_Suchen_Einzel
         Me.Artikelnummer.EvrovanDataBoundProzentBox = False
         Me.Artikelnummer.EvrovanFormatEnabled = False
         Me.Artikelnummer.EvrovanFormatString = "#,##0.00"
-        Me.Artikelnummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AutoTok
+        Me.Artikelnummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Artikelnummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.Artikelnummer.EvrovanProzentAusgabeAktivieren = False
         Me.Artikelnummer.EvrovanProzentText = "0,00000"
@@ -536,7 +536,7 @@ Partial Class Artikel_Suchen_Einzel
         Me.BestellNr.EvrovanDataBoundProzentBox = False
         Me.BestellNr.EvrovanFormatEnabled = False
         Me.BestellNr.EvrovanFormatString = "#,##0.00"
-        Me.BestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AutoTok
+        Me.BestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.BestellNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.BestellNr.EvrovanProzentAusgabeAktivieren = False
         Me.BestellNr.EvrovanProzentText = "0,00000"
@@ -686,7 +686,7 @@ Partial Class Artikel_Suchen_Einzel
         Me.grdVkHistory.EvrovanDGVColsNotInvisible = Nothing
         Me.grdVkHistory.EvrovanDGVEditColumns = Nothing
         Me.grdVkHistory.EvrovanDGVRegistryKey = ""
-        Me.grdVkHistory.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SpaltenGröße
+        Me.grdVkHistory.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidth
         Me.grdVkHistory.TabIndex = 38
         Me.grdVkHistory.TabStop = False
         '
@@ -865,7 +865,7 @@ Partial Class Artikel_Suchen_Einzel
         Me.Brutto.EvrovanDataBoundProzentBox = False
         Me.Brutto.EvrovanFormatEnabled = True
         Me.Brutto.EvrovanFormatString = "#,##0.00"
-        Me.Brutto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AutoTok
+        Me.Brutto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Brutto.EvrovanOnFocusCursorOnTextEnd = False
         Me.Brutto.EvrovanProzentAusgabeAktivieren = False
         Me.Brutto.EvrovanProzentText = "0,00000"
@@ -892,7 +892,7 @@ Partial Class Artikel_Suchen_Einzel
         Me.Netto.EvrovanDataBoundProzentBox = False
         Me.Netto.EvrovanFormatEnabled = True
         Me.Netto.EvrovanFormatString = "#,##0.00"
-        Me.Netto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AutoTok
+        Me.Netto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Netto.EvrovanOnFocusCursorOnTextEnd = False
         Me.Netto.EvrovanProzentAusgabeAktivieren = False
         Me.Netto.EvrovanProzentText = "0,00000"
@@ -930,7 +930,7 @@ Partial Class Artikel_Suchen_Einzel
         Me.Werks.EvrovanDataBoundProzentBox = False
         Me.Werks.EvrovanFormatEnabled = True
         Me.Werks.EvrovanFormatString = "#,##0.00"
-        Me.Werks.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AutoTok
+        Me.Werks.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Werks.EvrovanOnFocusCursorOnTextEnd = False
         Me.Werks.EvrovanProzentAusgabeAktivieren = False
         Me.Werks.EvrovanProzentText = "0,00000"
@@ -1036,7 +1036,7 @@ Partial Class Artikel_Suchen_Einzel
         Me.EKMulti.EvrovanDataBoundProzentBox = False
         Me.EKMulti.EvrovanFormatEnabled = True
         Me.EKMulti.EvrovanFormatString = "#,##0.00"
-        Me.EKMulti.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AutoTok
+        Me.EKMulti.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.EKMulti.EvrovanOnFocusCursorOnTextEnd = False
         Me.EKMulti.EvrovanProzentAusgabeAktivieren = False
         Me.EKMulti.EvrovanProzentText = "0,00000"
@@ -1052,7 +1052,7 @@ Partial Class Artikel_Suchen_Einzel
         Me.EK.EvrovanDataBoundProzentBox = False
         Me.EK.EvrovanFormatEnabled = True
         Me.EK.EvrovanFormatString = "#,##0.00"
-        Me.EK.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AutoTok
+        Me.EK.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.EK.EvrovanOnFocusCursorOnTextEnd = False
         Me.EK.EvrovanProzentAusgabeAktivieren = False
         Me.EK.EvrovanProzentText = "0,00000"
@@ -1068,7 +1068,7 @@ Partial Class Artikel_Suchen_Einzel
         Me.ListenVk.EvrovanDataBoundProzentBox = False
         Me.ListenVk.EvrovanFormatEnabled = True
         Me.ListenVk.EvrovanFormatString = "#,##0.00"
-        Me.ListenVk.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AutoTok
+        Me.ListenVk.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.ListenVk.EvrovanOnFocusCursorOnTextEnd = False
         Me.ListenVk.EvrovanProzentAusgabeAktivieren = False
         Me.ListenVk.EvrovanProzentText = "0,00000"
@@ -1210,7 +1210,7 @@ Partial Class Artikel_Suchen_Einzel
         Me.cntHaupt.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.cntHaupt.EvrovanSCPanel2MinSize = 25
         Me.cntHaupt.EvrovanSCSplitterRegistryKey = "ArtikelGrosseSuche_EinzelAnsicht_Splitter"
-        Me.cntHaupt.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.NumSaveFromRight
+        Me.cntHaupt.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.cntHaupt.EvrovanSplitterLineEnabled = True
         Me.cntHaupt.TabIndex = 59
         '
@@ -1286,8 +1286,8 @@ Partial Class Artikel_Suchen_Einzel
         Me.EvrovanFormBackupTop = -236
         Me.EvrovanFormContorlsEnabledOption.ControlsEnabled = False
         Me.EvrovanFormControlsEnabledSetzen = True
-        Me.EvrovanFormModul = Quatero.Basis.Forms.EvrovanFormModul.Artikel_Suchen
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.Forms.UtilFormWindowSaveOption.Keinspeichern
+        Me.EvrovanFormModul = Quatero.Basis.FormsCore.EvrovanFormModul.Artikel
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.Forms.UtilFormWindowSaveOption.SaveNone
         CType(Me.grdArtikel, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.bNavArtikel, System.ComponentModel.ISupportInitialize).EndInit()
         Me.bNavArtikel.ResumeLayout(False)

@@ -133,7 +133,7 @@ Public Class Artikel_Suchen_Einzel
     ''' </summary>
     Private Sub PreiseAnzeigen()
         'Berechnung der Preise 
-        Dim clsPreisBerechnung As New Artikel_DatenHandling.Preise
+        Dim clsPreisBerechnung As New Daten.Preise
 
         clsPreisBerechnung.Ident = m_ArtikelIdent
         clsPreisBerechnung.Hkz = m_HKZ
@@ -241,7 +241,7 @@ Public Class Artikel_Suchen_Einzel
     ''' </summary>
     Private Sub DatenInFormAnzeigen()
 
-        Dim clsSatzSVA As New Sätze.ArtikelSatzVerarbeiten
+        Dim clsSatzSVA As New ArtikelSatzVerarbeiten
         clsSatzSVA.HKZ = m_HKZ
         clsSatzSVA.BestellNr = m_SuchBestellnummer
         'Langtext lesen
@@ -249,7 +249,7 @@ Public Class Artikel_Suchen_Einzel
         'Einkauf berechnen
         clsSatzSVA.EinkaufBerechnen = False
         'DatenSource ist die globale UGS
-        clsSatzSVA.DatenSourceFürOpenFestlegen = Sätze.ArtikelSatzVerarbeiten.DatenSourceBeimLesen.Artikel_UGS
+        clsSatzSVA.DatenSourceFürOpenFestlegen = Sätze.DatenSourceBeimLesen.Artikel_UGS
         'Alle Artikel mit der Bestellnummer holen
         If clsSatzSVA.OpenTabelleForBestellNummerSuche("=") > 0 Then
             ' If several records share the order number, only the first is shown.
@@ -282,7 +282,7 @@ Public Class Artikel_Suchen_Einzel
     End Sub
 
     Private Sub Artikel_Suchen_Einzel_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        m_progId = Artikel_DatenHandling.GetProgId()
+        m_progId = SharedFunktionen.GetProgId()
 
         'Defaults
         ErgebnisFiltern = False
@@ -426,7 +426,7 @@ Public Class Artikel_Suchen_Einzel
     End Sub
     Private Sub grdVkHistorySetzen()
 
-        Dim clsKlasse = New Artikel_DatenHandling.Statisik
+        Dim clsKlasse = New Daten.Statisik
         'Defaults
         clsKlasse.VonAdrGruppe = -1
         clsKlasse.KundenNummer = -1
@@ -749,7 +749,7 @@ Public Class Artikel_Suchen_Einzel
         ' In single-choice mode nothing is taken once the basket grid holds any row, even if only
         ' one row is selected here.
         If NurEinArtikelWählbar AndAlso m_ArtikelSucheHaupt.grdArtikelÜbernehmen.RowCount > 0 Then
-            EvrovanMsgBox.Show("Bei der kleinen Suche können Sie nur einen Artikel Übernehmen", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Bei der kleinen Suche können Sie nur einen Artikel Übernehmen", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 

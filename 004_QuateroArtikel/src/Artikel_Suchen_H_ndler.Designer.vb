@@ -54,7 +54,7 @@ Partial Class Artikel_Suchen_Händler
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.BS_Artikel = New System.Windows.Forms.BindingSource(Me.components)
         Me.BS_Warengruppen = New System.Windows.Forms.BindingSource(Me.components)
-        Me.grdCtrlHändler = New Quatero.Artikel.EvrovanHändlerCtrl()
+        Me.grdCtrlHändler = New Quatero.Artikel.Suchen.EvrovanHändlerCtrl()
         Me.cntSuchErgebnis.Panel1.SuspendLayout()
         Me.cntSuchErgebnis.Panel2.SuspendLayout()
         Me.cntSuchErgebnis.SuspendLayout()
@@ -88,7 +88,7 @@ Partial Class Artikel_Suchen_Händler
         Me.cntSuchErgebnis.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.cntSuchErgebnis.EvrovanSCPanel2MinSize = 25
         Me.cntSuchErgebnis.EvrovanSCSplitterRegistryKey = "ArtikelGrosseSuche_Splitter"
-        Me.cntSuchErgebnis.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.Persönlich
+        Me.cntSuchErgebnis.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.cntSuchErgebnis.EvrovanSplitterLineEnabled = True
         Me.cntSuchErgebnis.TabIndex = 60
         '
@@ -205,7 +205,7 @@ Partial Class Artikel_Suchen_Händler
         Me.grdArtikel.EvrovanDGVDefaultColumns.Add(AnzahlVerkauft)
         Me.grdArtikel.EvrovanDGVEditColumns = Nothing
         Me.grdArtikel.EvrovanDGVRegistryKey = "grdArtikel_Suche_Händler"
-        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NichtSpeichern
+        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdArtikel.EvrovanDGVStyle = True
         Me.grdArtikel.TabIndex = 57
         '
@@ -270,8 +270,8 @@ Partial Class Artikel_Suchen_Händler
         Me.Name = "Artikel_Suchen_Händler"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = -31
-        Me.EvrovanFormModul = Quatero.Basis.Forms.EvrovanFormModul.Artikel
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.Forms.UtilFormWindowSaveOption.NichtSpeichern
+        Me.EvrovanFormModul = Quatero.Basis.FormsCore.EvrovanFormModul.Artikel
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.Forms.UtilFormWindowSaveOption.SaveNone
         Me.cntSuchErgebnis.Panel1.ResumeLayout(False)
         Me.cntSuchErgebnis.Panel2.ResumeLayout(False)
         Me.cntSuchErgebnis.ResumeLayout(False)
@@ -292,5 +292,5 @@ Partial Class Artikel_Suchen_Händler
     Friend WithEvents BS_Warengruppen As System.Windows.Forms.BindingSource
     Friend WithEvents grdArtikel As Quatero.Controls.EvrovanDataGridView
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents grdCtrlHändler As Quatero.Artikel.EvrovanHändlerCtrl
+    Friend WithEvents grdCtrlHändler As Quatero.Artikel.Suchen.EvrovanHändlerCtrl
 End Class

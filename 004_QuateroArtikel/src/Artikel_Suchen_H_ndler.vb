@@ -48,7 +48,7 @@ Public Class Artikel_Suchen_Händler
             Dim infoArtikel As Artikel_Finder = New Artikel_Finder(strHKZ, m_SuchBestellnummer, ArtikelMaskenModus.Finder_Artikelbearbeitung)
             infoArtikel.ShowDialog()
         Else
-            EvrovanMsgBox.Show("Unvollständige Artikelangaben (HKZ fehlt)", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Unvollständige Artikelangaben (HKZ fehlt)", EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
 
     End Sub
@@ -116,7 +116,7 @@ Public Class Artikel_Suchen_Händler
     Private Sub Artikel_Suchen_Händler_Load(sender As Object, e As EventArgs) Handles Me.Load
         DatenAusSucheErmitteln = False
         m_HKZ = globalVorgaben().SuchHändler
-        m_progId = Artikel_DatenHandling.GetProgId
+        m_progId = SharedFunktionen.GetProgId
         ErgebnisFiltern = False
         EkPreiseAnzeigen = globalVorgaben.EKPreiseAnzeigen
         m_Maskenmodus = Artikel_GlobalVar.MaskenModus.Händler
@@ -150,7 +150,7 @@ Public Class Artikel_Suchen_Händler
         m_clsSuchen.HKZ = UtilString.NZ(m_HKZ)
         m_clsSuchen.NeuerSuchVorgang = m_NeuerSuchVorgang
         m_clsSuchen.ZurückBlättern = Me.SucheZurück
-        m_clsSuchen.AnzeigeArt = ArtikelSuche.AnzeigeArtArtikel.ArtikelSuche
+        m_clsSuchen.AnzeigeArt = ArtikelSuche.AnzeigeArtArtikel.Aktive
         m_clsSuchen.AlleHändler = Me.AlleHändler
         m_clsSuchen.SuchBegriff = Me.Suchbegriff
         m_clsSuchen.MakroNummer = Me.MakroNummer
@@ -552,7 +552,7 @@ Public Class Artikel_Suchen_Händler
     ''' </summary>
     Private Sub AktuellenArtikelÜbernehmen()
         If Me.NurEinArtikelWählbar AndAlso Me.m_ArtikelSucheHaupt.grdArtikelÜbernehmen.RowCount > 0 Then
-            EvrovanMsgBox.Show("Bei der kleinen Suche können Sie nur einen Artikel Übernehmen", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Bei der kleinen Suche können Sie nur einen Artikel Übernehmen", EvrovanMsgBoxStyle.ButtonOKOnly)
         Else
             Dim glb As New Globals
             Dim SqlUpdate As String

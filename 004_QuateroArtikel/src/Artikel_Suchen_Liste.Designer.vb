@@ -162,7 +162,7 @@ Partial Class Artikel_Suchen_Liste
         Me.grdArtikel.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn23)
         Me.grdArtikel.EvrovanDGVEditColumns = Nothing
         Me.grdArtikel.EvrovanDGVRegistryKey = "grdArtikelGrosseSuche_Liste"
-        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NichtSpeichern
+        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdArtikel.TabIndex = 57
         '
         'bNavArtikel
@@ -209,7 +209,7 @@ Partial Class Artikel_Suchen_Liste
         Me.Name = "Artikel_Suchen_Liste"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.Forms.UtilFormWindowSaveOption.Nichts
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.Forms.UtilFormWindowSaveOption.SaveNone
         CType(Me.grdArtikel, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.bNavArtikel, System.ComponentModel.ISupportInitialize).EndInit()
         Me.bNavArtikel.ResumeLayout(False)

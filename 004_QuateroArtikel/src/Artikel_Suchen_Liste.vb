@@ -149,7 +149,7 @@ Public Class Artikel_Suchen_Liste
     ''' </summary>
     Private Sub Artikel_Suchen_Spalten_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
 
-        Me.m_progId = Artikel_DatenHandling.GetProgId
+        Me.m_progId = SharedFunktionen.GetProgId
         Me.ErgebnisFiltern = False
         Me.EkPreiseAnzeigen = VorgabenVerwalten.globalVorgaben.EKPreiseAnzeigen
         ' With MitLeeremFormStarten the grid stays empty until the first StartSuche.
@@ -214,7 +214,7 @@ Public Class Artikel_Suchen_Liste
             m_clsSuchen.NeuerSuchVorgang = m_NeuerSuchVorgang
             m_clsSuchen.ZurückBlättern = Me.SucheZurück
 
-            m_clsSuchen.AnzeigeArt = ArtikelSuche.AnzeigeArtArtikel.Ohne
+            m_clsSuchen.AnzeigeArt = ArtikelSuche.AnzeigeArtArtikel.Aktive
 
             m_clsSuchen.AlleHändler = Me.AlleHändler
             m_clsSuchen.SuchBegriff = Me.Suchbegriff
@@ -574,7 +574,7 @@ Public Class Artikel_Suchen_Liste
         If Me.NurEinArtikelWählbar AndAlso _
                 Me.m_ArtikelSucheHaupt.grdArtikelÜbernehmen.RowCount > 0 Then
 
-            EvrovanMsgBox.Show("Bei der kleinen Suche können Sie nur einen Artikel Übernehmen", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Bei der kleinen Suche können Sie nur einen Artikel Übernehmen", EvrovanMsgBoxStyle.ButtonOKOnly)
 
             Exit Sub
         End If

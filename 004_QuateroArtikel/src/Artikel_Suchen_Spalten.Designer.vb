@@ -95,7 +95,7 @@ Partial Class Artikel_Suchen_Spalten
         Me.cntSuchErgebnis.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.cntSuchErgebnis.EvrovanSCPanel2MinSize = 25
         Me.cntSuchErgebnis.EvrovanSCSplitterRegistryKey = "ArtikelGrosseSuche_Splitter"
-        Me.cntSuchErgebnis.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.IntegerRegistry
+        Me.cntSuchErgebnis.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.cntSuchErgebnis.EvrovanSplitterLineEnabled = True
         Me.cntSuchErgebnis.TabIndex = 60
         '
@@ -118,7 +118,7 @@ Partial Class Artikel_Suchen_Spalten
         Me.SpaltenContainer_Links.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.SpaltenContainer_Links.EvrovanSCPanel2MinSize = 25
         Me.SpaltenContainer_Links.EvrovanSCSplitterRegistryKey = "ArtikelGrosseSuche_SplitterLinks"
-        Me.SpaltenContainer_Links.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.IntegerRegistry
+        Me.SpaltenContainer_Links.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.SpaltenContainer_Links.EvrovanSplitterLineEnabled = True
         Me.SpaltenContainer_Links.TabIndex = 0
         '
@@ -186,7 +186,7 @@ Partial Class Artikel_Suchen_Spalten
         Me.grdWarengruppen.EvrovanDGVColsNotInvisible = Nothing
         Me.grdWarengruppen.EvrovanDGVEditColumns = Nothing
         Me.grdWarengruppen.EvrovanDGVRegistryKey = "grdWarenGrosseSuche"
-        Me.grdWarengruppen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.IntegerRegistry
+        Me.grdWarengruppen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdWarengruppen.EvrovanDGVStyle = True
         Me.grdWarengruppen.TabIndex = 24
         '
@@ -301,7 +301,7 @@ Partial Class Artikel_Suchen_Spalten
         Me.grdArtikel.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn62)
         Me.grdArtikel.EvrovanDGVEditColumns = Nothing
         Me.grdArtikel.EvrovanDGVRegistryKey = "grdArtikelGrosseSuche"
-        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.IntegerRegistry
+        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdArtikel.EvrovanDGVStyle = True
         Me.grdArtikel.TabIndex = 57
         '
@@ -348,7 +348,7 @@ Partial Class Artikel_Suchen_Spalten
         Me.Name = "Artikel_Suchen_Spalten"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormModul = Quatero.Basis.Forms.EvrovanFormModul.SpaltenSuchfenster
+        Me.EvrovanFormModul = Quatero.Basis.FormsCore.EvrovanFormModul.Artikel
         Me.EvrovanFormWindowSaveOption = Quatero.Basis.Forms.UtilFormWindowSaveOption.SaveWindowPosition
         Me.cntSuchErgebnis.Panel1.ResumeLayout(False)
         Me.cntSuchErgebnis.Panel2.ResumeLayout(False)

@@ -88,7 +88,7 @@ Public Class Artikel_Suchen_Spalten
     Private Sub Artikel_Suchen_Spalten_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         DatenAusSucheErmitteln = False
         m_HKZ = VorgabenVerwalten.globalVorgaben.SuchHändler
-        m_progId = Artikel_DatenHandling.GetProgId
+        m_progId = SharedFunktionen.GetProgId
         ErgebnisFiltern = False
         EkPreiseAnzeigen = VorgabenVerwalten.globalVorgaben.EKPreiseAnzeigen
         m_Maskenmodus = Artikel_GlobalVar.MaskenModus.Spalten
@@ -569,16 +569,16 @@ Public Class Artikel_Suchen_Spalten
             ' The two multi-article entries get Not NurEinArtikelWählbar as an extra argument. The
             ' single entry does not, because AktuellenArtikelÜbernehmen applies the one-article
             ' rule itself.
-            menue.AddItem("alle Artikel übernehmen", , AddressOf popUp_AlleAuswählen_Click, Not NurEinArtikelWählbar)
-            menue.AddItem("aktuellen Artikel übernehmen", , AddressOf popUp_EinenAuswählen_Click)
-            menue.AddItem("selektierte Artikel übernehmen", , AddressOf popUp_SelektierteAuswählen_Click, Not NurEinArtikelWählbar)
+            menue.AddItem("alle Artikel übernehmen", "", AddressOf popUp_AlleAuswählen_Click, Not NurEinArtikelWählbar)
+            menue.AddItem("aktuellen Artikel übernehmen", "", AddressOf popUp_EinenAuswählen_Click)
+            menue.AddItem("selektierte Artikel übernehmen", "", AddressOf popUp_SelektierteAuswählen_Click, Not NurEinArtikelWählbar)
             menue.AddItemSeperator()
             menue.AddItem("Online (Artikel Deeplink)", "suchen", AddressOf popUp_SuchenDeepLink_Click)
             menue.AddItemSeperator()
-            menue.AddItem("Google", , AddressOf popUp_SuchenGoogle_Click)
-            menue.AddItem("Amazon", , AddressOf popUp_SuchenAmazon_Click)
-            menue.AddItem("Ebay", , AddressOf popUp_SuchenEbay_Click)
-            menue.AddItem("Wiki", , AddressOf popUp_SuchenWiki_Click)
+            menue.AddItem("Google", "", AddressOf popUp_SuchenGoogle_Click)
+            menue.AddItem("Amazon", "", AddressOf popUp_SuchenAmazon_Click)
+            menue.AddItem("Ebay", "", AddressOf popUp_SuchenEbay_Click)
+            menue.AddItem("Wiki", "", AddressOf popUp_SuchenWiki_Click)
             menue.AddItemSeperator()
             menue.Show()
         End If

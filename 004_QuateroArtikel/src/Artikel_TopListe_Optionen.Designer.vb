@@ -106,7 +106,7 @@ Partial Class Artikel_TopListe_Optionen
         Me.tbxHandelUrsprung.EvrovanDataBoundProzentBox = False
         Me.tbxHandelUrsprung.EvrovanFormatEnabled = False
         Me.tbxHandelUrsprung.EvrovanFormatString = "#,##0.00"
-        Me.tbxHandelUrsprung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimal
+        Me.tbxHandelUrsprung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxHandelUrsprung.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxHandelUrsprung.EvrovanOnFocusTextSelected = False
         Me.tbxHandelUrsprung.EvrovanProzentAusgabeAktivieren = False
@@ -122,7 +122,7 @@ Partial Class Artikel_TopListe_Optionen
         Me.tbxPraefUrsprung.EvrovanDataBoundProzentBox = False
         Me.tbxPraefUrsprung.EvrovanFormatEnabled = False
         Me.tbxPraefUrsprung.EvrovanFormatString = "#,##0.00"
-        Me.tbxPraefUrsprung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimal
+        Me.tbxPraefUrsprung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxPraefUrsprung.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxPraefUrsprung.EvrovanOnFocusTextSelected = False
         Me.tbxPraefUrsprung.EvrovanProzentAusgabeAktivieren = False
@@ -138,7 +138,7 @@ Partial Class Artikel_TopListe_Optionen
         Me.tbxeCI.EvrovanDataBoundProzentBox = False
         Me.tbxeCI.EvrovanFormatEnabled = False
         Me.tbxeCI.EvrovanFormatString = "#,##0.00"
-        Me.tbxeCI.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimal
+        Me.tbxeCI.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxeCI.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxeCI.EvrovanOnFocusTextSelected = False
         Me.tbxeCI.EvrovanProzentAusgabeAktivieren = False
@@ -177,7 +177,7 @@ Partial Class Artikel_TopListe_Optionen
         Me.btnStartTopListe.Location = New System.Drawing.Point(265, 451)
         Me.btnStartTopListe.Name = "btnStartTopListe"
         Me.btnStartTopListe.Size = New System.Drawing.Size(105, 32)
-        Me.btnStartTopListe.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnStartTopListe.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnStartTopListe.EvrovanClickOnEnter = False
         Me.btnStartTopListe.EvrovanImageKey = ""
         Me.btnStartTopListe.TabIndex = 20
@@ -207,7 +207,7 @@ Partial Class Artikel_TopListe_Optionen
         Me.DatenPlus.Location = New System.Drawing.Point(8, 255)
         Me.DatenPlus.Name = "DatenPlus"
         Me.DatenPlus.Size = New System.Drawing.Size(26, 24)
-        Me.DatenPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.DatenPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.DatenPlus.EvrovanClickOnEnter = False
         Me.DatenPlus.EvrovanImageKey = "Plus"
         Me.DatenPlus.TabIndex = 79
@@ -221,7 +221,7 @@ Partial Class Artikel_TopListe_Optionen
         Me.btnAlleMerkmaleLöschen.Location = New System.Drawing.Point(247, 247)
         Me.btnAlleMerkmaleLöschen.Name = "btnAlleMerkmaleLöschen"
         Me.btnAlleMerkmaleLöschen.Size = New System.Drawing.Size(105, 32)
-        Me.btnAlleMerkmaleLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnAlleMerkmaleLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAlleMerkmaleLöschen.EvrovanClickOnEnter = False
         Me.btnAlleMerkmaleLöschen.EvrovanImageKey = "Minus"
         Me.btnAlleMerkmaleLöschen.TabIndex = 78
@@ -302,7 +302,7 @@ Partial Class Artikel_TopListe_Optionen
         Me.DatenMinus.Location = New System.Drawing.Point(40, 255)
         Me.DatenMinus.Name = "DatenMinus"
         Me.DatenMinus.Size = New System.Drawing.Size(26, 24)
-        Me.DatenMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.DatenMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.DatenMinus.EvrovanClickOnEnter = False
         Me.DatenMinus.EvrovanImageKey = "Minus"
         Me.DatenMinus.TabIndex = 75

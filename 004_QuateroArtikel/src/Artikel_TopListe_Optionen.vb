@@ -106,7 +106,7 @@ Public Class Artikel_TopListe_Optionen
             MerkmaleDatenSpeichern()
         Else
             ' Alle Löschen, wurde mit einer Abfrage bestätigt
-            If EvrovanMsgBox.Show("Alle Merkmale löschen", EvrovanMsgBoxStyle.OKCancel, "Löschen", "Abbrechen", "Löschen") = EvrovanMsgBoxResult.OK Then
+            If EvrovanMsgBox.Show("Alle Merkmale löschen", EvrovanMsgBoxStyle.ButtonYesNoCustum, "Löschen", "Abbrechen", "Löschen") = EvrovanMsgBoxResult.EvrovanYes Then
                 grdMerkmale.EndEdit()
                 ' This delete goes straight to the database rather than through sqlRe_Merkmale.
                 Artikel_GlobalVar.SqlConnector.RunSql("DELETE FROM Artikel_Merkmale_Für_Auswertung")

@@ -65,7 +65,7 @@ Public Class Artikel_WebService
 
         Private Function EvrovanURLEncode(ByVal StringToEncode As String) As String
             Dim strEncoded As String
-            strEncoded = HttpUtility.UrlEncode(StringToEncode, System.Text.Encoding.UTF8)
+            strEncoded = System.Web.HttpUtility.UrlEncode(StringToEncode, System.Text.Encoding.UTF8)
             Return strEncoded
         End Function
         Private Function MakeUrl_ArtikelDeepLink()
@@ -246,7 +246,7 @@ Public Class Artikel_WebService
             ' callers must check for Nothing.
             If m_rc = 0 Then
             Else
-                EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.ToolTipIconExclamationMark, "Fehler bei der Verbindung")
+                EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.PictureExclamation, "Fehler bei der Verbindung")
                 Return Nothing
             End If
 
@@ -279,7 +279,7 @@ Public Class Artikel_WebService
                 If m_rc = 0 Then
                     Return True
                 Else
-                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.ToolTipIconExclamationMark, "Fehler bei der Verbindung")
+                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.PictureExclamation, "Fehler bei der Verbindung")
                     Return False
                 End If
 
@@ -316,7 +316,7 @@ Public Class Artikel_WebService
 
             If m_rc = 0 Then
             Else
-                EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.ToolTipIconExclamationMark, "Fehler bei der Verbindung")
+                EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.PictureExclamation, "Fehler bei der Verbindung")
                 Return Nothing
             End If
 
@@ -353,7 +353,7 @@ Public Class Artikel_WebService
 
             If m_rc = 0 Then
             Else
-                EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.ToolTipIconExclamationMark, "Fehler bei der Verbindung")
+                EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.PictureExclamation, "Fehler bei der Verbindung")
                 Return False
             End If
 
@@ -382,7 +382,7 @@ Public Class Artikel_WebService
                 If m_rc = 0 Then
 
                 Else
-                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.ToolTipIconExclamationMark, "Fehler bei der Verbindung")
+                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.PictureExclamation, "Fehler bei der Verbindung")
                     Return
                 End If
 

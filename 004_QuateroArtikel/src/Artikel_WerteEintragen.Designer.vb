@@ -107,7 +107,7 @@ Partial Class Artikel_WerteEintragen
         Me.btnSuchenBis.Location = New System.Drawing.Point(313, 80)
         Me.btnSuchenBis.Name = "btnSuchenBis"
         Me.btnSuchenBis.Size = New System.Drawing.Size(26, 24)
-        Me.btnSuchenBis.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.btnSuchenBis.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSuchenBis.EvrovanClickOnEnter = false
         Me.btnSuchenBis.EvrovanImageKey = "Suchen"
         Me.btnSuchenBis.TabIndex = 34
@@ -119,7 +119,7 @@ Partial Class Artikel_WerteEintragen
         Me.btnSuchenVon.Location = New System.Drawing.Point(171, 81)
         Me.btnSuchenVon.Name = "btnSuchenVon"
         Me.btnSuchenVon.Size = New System.Drawing.Size(26, 24)
-        Me.btnSuchenVon.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.btnSuchenVon.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSuchenVon.EvrovanClickOnEnter = false
         Me.btnSuchenVon.EvrovanImageKey = "Suchen"
         Me.btnSuchenVon.TabIndex = 33
@@ -152,7 +152,7 @@ Partial Class Artikel_WerteEintragen
         Me.tbxBis.EvrovanDataBoundProzentBox = false
         Me.tbxBis.EvrovanFormatEnabled = false
         Me.tbxBis.EvrovanFormatString = "#,##0.00"
-        Me.tbxBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.tbxBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxBis.EvrovanOnFocusCursorOnTextEnd = false
         Me.tbxBis.EvrovanOnFocusTextSelected = false
         Me.tbxBis.EvrovanProzentAusgabeAktivieren = false
@@ -169,7 +169,7 @@ Partial Class Artikel_WerteEintragen
         Me.tbxVon.EvrovanDataBoundProzentBox = false
         Me.tbxVon.EvrovanFormatEnabled = false
         Me.tbxVon.EvrovanFormatString = "#,##0.00"
-        Me.tbxVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.tbxVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxVon.EvrovanOnFocusCursorOnTextEnd = false
         Me.tbxVon.EvrovanOnFocusTextSelected = false
         Me.tbxVon.EvrovanProzentAusgabeAktivieren = false
@@ -309,7 +309,7 @@ Partial Class Artikel_WerteEintragen
         Me.tbxNeu.EvrovanDataBoundProzentBox = false
         Me.tbxNeu.EvrovanFormatEnabled = false
         Me.tbxNeu.EvrovanFormatString = "#,##0.00"
-        Me.tbxNeu.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.tbxNeu.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxNeu.EvrovanOnFocusCursorOnTextEnd = false
         Me.tbxNeu.EvrovanOnFocusTextSelected = false
         Me.tbxNeu.EvrovanProzentAusgabeAktivieren = false
@@ -327,7 +327,7 @@ Partial Class Artikel_WerteEintragen
         Me.tbxAktuell.EvrovanDataBoundProzentBox = false
         Me.tbxAktuell.EvrovanFormatEnabled = false
         Me.tbxAktuell.EvrovanFormatString = "#,##0.00"
-        Me.tbxAktuell.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.tbxAktuell.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxAktuell.EvrovanOnFocusCursorOnTextEnd = false
         Me.tbxAktuell.EvrovanOnFocusTextSelected = false
         Me.tbxAktuell.EvrovanProzentAusgabeAktivieren = false
@@ -436,7 +436,7 @@ Partial Class Artikel_WerteEintragen
         Me.Start.Location = New System.Drawing.Point(646, 353)
         Me.Start.Name = "Start"
         Me.Start.Size = New System.Drawing.Size(105, 32)
-        Me.Start.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.gross
+        Me.Start.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.Start.EvrovanClickOnEnter = false
         Me.Start.EvrovanImageKey = ""
         Me.Start.TabIndex = 25
@@ -471,7 +471,7 @@ Partial Class Artikel_WerteEintragen
         Me.grdHändler.AutoSizeRowsMode = System.Windows.Forms.DataGridViewAutoSizeRowsMode.DisplayedCells
         Me.grdHändler.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.grdHändler.Cursor = System.Windows.Forms.Cursors.Default
-        Me.grdHändler.DatenSourceFestlegen = Quatero.Artikel.Suchen.EvrovanHändlerGridView.SourceFestlegen.Artikel
+        Me.grdHändler.DatenSourceFestlegen = Quatero.Artikel.Suchen.EvrovanHändlerGridView.SourceFestlegen.Händler
         Me.grdHändler.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
         Me.grdHändler.HKZ = ""
         Me.grdHändler.LeerStarten = false
@@ -487,7 +487,7 @@ Partial Class Artikel_WerteEintragen
         Me.grdHändler.EvrovanDGVColsNotInvisible = Nothing
         Me.grdHändler.EvrovanDGVEditColumns = Nothing
         Me.grdHändler.EvrovanDGVRegistryKey = ""
-        Me.grdHändler.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Registry
+        Me.grdHändler.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdHändler.TabIndex = 4
         Me.ToolTip1.SetToolTip(Me.grdHändler, "Bitte Händler wählen")
         '
@@ -579,7 +579,7 @@ Partial Class Artikel_WerteEintragen
         Me.EvrovanFormAutoBackColorEnabled = false
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = -27
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.ohne
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.EvrovanGroupBox1.ResumeLayout(false)
         Me.EvrovanGroupBox1.PerformLayout
         Me.EvrovanGroupBox2.ResumeLayout(false)

@@ -415,7 +415,7 @@ Public Class Artikel_WerteEintragen
         ' The count runs before the question, using the same filter as the update. An unparsable
         ' Aktuell value throws here from SqlZahl.
         strQuestion = BetroffeneArtikelErmitteln() & " Artikel werden geändert"
-        If Quatero.Basis.Forms.EvrovanMsgBox.Show(strInfo, EvrovanMsgBoxStyle.OkCancel, "Änderungen durchführen", "Abbrechen", strQuestion) = EvrovanMsgBoxResult.Ok Then
+        If Quatero.Basis.Forms.EvrovanMsgBox.Show(strInfo, EvrovanMsgBoxStyle.ButtonYesNoCustum, "Änderungen durchführen", "Abbrechen", strQuestion) = EvrovanMsgBoxResult.EvrovanYes Then
             Dim objWartung As New Artikel.Daten.Preise.Wartung
 
             'Referenzierte eigene Artikel mitändern oder nicht ...
@@ -436,7 +436,7 @@ Public Class Artikel_WerteEintragen
                 cmd.CommandText = "Select * from Artikel WHERE " & strWhere
                 Dim dta As DataTable = Utilities.Artikel_GlobalVar.SqlConnector.GetData(cmd)
                 If Not dta Is Nothing AndAlso dta.Rows.Count > 0 Then
-                    If (EvrovanMsgBox.Show("Änderungen an den Hauptartikeln (Anzahl: " & dta.Rows.Count.ToString & ")  werden bei den referenzierten Artikeln des Händlers: " & VorgabenVerwalten.globalVorgaben.Artikel_Eigene_HKZ & " durchgeführt", EvrovanMsgBoxStyle.OkCancel, "Änderungen durchführen", "Abbrechen", strQuestion) = EvrovanMsgBoxResult.Ok) Then
+                    If (EvrovanMsgBox.Show("Änderungen an den Hauptartikeln (Anzahl: " & dta.Rows.Count.ToString & ")  werden bei den referenzierten Artikeln des Händlers: " & VorgabenVerwalten.globalVorgaben.Artikel_Eigene_HKZ & " durchgeführt", EvrovanMsgBoxStyle.ButtonYesNoCustum, "Änderungen durchführen", "Abbrechen", strQuestion) = EvrovanMsgBoxResult.EvrovanYes) Then
                         blnHauptArtikelAendern = True
                         Dim strSql1 As String = ""
                         ' There is one UPDATE per main article row, matched by RevNummer in the
@@ -466,10 +466,10 @@ Public Class Artikel_WerteEintragen
                             CmdEdit.CommandText = strSql1
                             CmdEdit.ExecuteNonQuery()
                         Next
-                        EvrovanMsgBox.Show("Änderungen an den Hauptartikeln wurden durchgeführt", EvrovanMsgBoxStyle.Information)
+                        EvrovanMsgBox.Show("Änderungen an den Hauptartikeln wurden durchgeführt", EvrovanMsgBoxStyle.PictureInformation)
                     End If
                 Else
-                    EvrovanMsgBox.Show("Es wurden keine Hauptartikel in den gewählten Bereich gefunden", EvrovanMsgBoxStyle.Information)
+                    EvrovanMsgBox.Show("Es wurden keine Hauptartikel in den gewählten Bereich gefunden", EvrovanMsgBoxStyle.PictureInformation)
                 End If
             End If
 
@@ -477,7 +477,7 @@ Public Class Artikel_WerteEintragen
             CmdEdit.CommandText = strSql
             CmdEdit.ExecuteNonQuery()
             Me.Cursor = Cursors.Default
-            EvrovanMsgBox.Show("EK Preise werden neu berechnet", EvrovanMsgBoxStyle.Information)
+            EvrovanMsgBox.Show("EK Preise werden neu berechnet", EvrovanMsgBoxStyle.PictureInformation)
             Me.Cursor = Cursors.WaitCursor
             ' Recalculation is keyed only by HKZ. The own-articles supplier is recalculated as
             ' well when its articles were changed above.
@@ -491,7 +491,7 @@ Public Class Artikel_WerteEintragen
             End If
 
             Me.Cursor = Cursors.Default
-            EvrovanMsgBox.Show("Vorgang abgeschlossen", EvrovanMsgBoxStyle.Information)
+            EvrovanMsgBox.Show("Vorgang abgeschlossen", EvrovanMsgBoxStyle.PictureInformation)
         End If
     End Sub
 
@@ -518,7 +518,7 @@ Public Class Artikel_WerteEintragen
         strWhere = WhereStringBasteln(strInfo)
 
         ' Abfrage
-        If Quatero.Basis.Forms.EvrovanMsgBox.Show(strInfo, EvrovanMsgBoxStyle.OkCancel, "Artikel umorganisieren", "Abbrechen", strQuestion) = EvrovanMsgBoxResult.Ok Then
+        If Quatero.Basis.Forms.EvrovanMsgBox.Show(strInfo, EvrovanMsgBoxStyle.ButtonYesNoCustum, "Artikel umorganisieren", "Abbrechen", strQuestion) = EvrovanMsgBoxResult.EvrovanYes Then
 
             ' Update durchführen
             Me.Cursor = Cursors.WaitCursor
@@ -577,15 +577,15 @@ Public Class Artikel_WerteEintragen
             CmdEdit.ExecuteNonQuery()
 
             Me.Cursor = Cursors.Default
-            EvrovanMsgBox.Show("Umorganisierung wurden durchgeführt", EvrovanMsgBoxStyle.Information)
+            EvrovanMsgBox.Show("Umorganisierung wurden durchgeführt", EvrovanMsgBoxStyle.PictureInformation)
         End If
     End Sub
 
     Private Sub Start_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start.Click
 
         ' Berechtigung !!!!
-        If Not Basis.ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.ArtikelBearbeiten) Then
-            EvrovanMsgBox.Show("Sie haben nicht die Berechtigung um Artikel zu bearbeiten", EvrovanMsgBoxStyle.Information)
+        If Not Basis.ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Artikel_Bearbeiten) Then
+            EvrovanMsgBox.Show("Sie haben nicht die Berechtigung um Artikel zu bearbeiten", EvrovanMsgBoxStyle.PictureInformation)
             Exit Sub
         End If
 
@@ -655,7 +655,7 @@ Public Class Artikel_WerteEintragen
     ''' The search dialog returns a BestellNr. For Artikelnummer the matching ArtikelNummer is
     ''' looked up; group selections assign nothing.
     ''' </summary>
-    Private Sub AusgewähltenWertZuweisen(ByVal tb As EvrovanTextBox, ByVal Wert As String)
+    Private Sub AusgewähltenWertZuweisen(ByVal tb As Quatero.Controls.EvrovanTextBox, ByVal Wert As String)
         If IsStringLeer(Wert) Then Exit Sub
 
         Select Case Me.Selektion.SelectedItem
@@ -694,7 +694,7 @@ Public Class Artikel_WerteEintragen
         ' The comparison is case-insensitive under Option Compare Text. Bis must come from the
         ' same supplier as Von.
         If Not IsStringLeer(Hkz) AndAlso m_HKZ <> Hkz Then
-            EvrovanMsgBox.Show("Sie haben bei Ihrer Auswahl den Händler geändert - Dies ist beim 'Bis' Feld unzulässig", EvrovanMsgBoxStyle.Information)
+            EvrovanMsgBox.Show("Sie haben bei Ihrer Auswahl den Händler geändert - Dies ist beim 'Bis' Feld unzulässig", EvrovanMsgBoxStyle.PictureInformation)
             Exit Sub
         End If
 

@@ -17,7 +17,7 @@ Public Class Datanorm
 
             If CheckObSchonGelaufen = True Then
 
-                If Quatero.Basis.Forms.EvrovanMsgBox.Show("Es wurde noch keine Geschwindigkeitsmessung Ihres Systems durchgeführt. Diese wird für die Anzeige der vorrausichtlichen Einspielzeit benötigt.", Quatero.Basis.Forms.EvrovanMsgBoxStyle.YesNo, "Zeitmessung jetzt starten", "später durchführen", "Zeitmessung Dauer ca. 60 Sekunden") = vbYes Then
+                If Quatero.Basis.Forms.EvrovanMsgBox.Show("Es wurde noch keine Geschwindigkeitsmessung Ihres Systems durchgeführt. Diese wird für die Anzeige der vorrausichtlichen Einspielzeit benötigt.", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Zeitmessung jetzt starten", "später durchführen", "Zeitmessung Dauer ca. 60 Sekunden") = vbYes Then
 
                     Dim objDatanormZeitErmitteln As New Quatero.Artikel.DatanormZeitErmitteln
                     Call objDatanormZeitErmitteln.ShowDialog()

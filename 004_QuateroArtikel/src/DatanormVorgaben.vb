@@ -84,7 +84,7 @@ Public Class DatanormVorgaben
         Else
             ' Only a message is shown. The supplier settings keep their previous values, or type
             ' defaults on the first read.
-            EvrovanMsgBox.Show("Der angegebene Händler konnte nicht gefunden werden", EvrovanMsgBoxStyle.OKOnly)
+            EvrovanMsgBox.Show("Der angegebene Händler konnte nicht gefunden werden", EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
     End Sub
 

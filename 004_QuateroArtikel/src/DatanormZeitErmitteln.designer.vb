@@ -95,7 +95,7 @@ Partial Class DatanormZeitErmitteln
         Me.tbxBenötigt.EvrovanDataBoundProzentBox = False
         Me.tbxBenötigt.EvrovanFormatEnabled = False
         Me.tbxBenötigt.EvrovanFormatString = "#,##0.00"
-        Me.tbxBenötigt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Text
+        Me.tbxBenötigt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxBenötigt.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxBenötigt.EvrovanProzentAusgabeAktivieren = False
         Me.tbxBenötigt.EvrovanProzentText = "0,00000"
@@ -121,7 +121,7 @@ Partial Class DatanormZeitErmitteln
         Me.tbxStop.EvrovanDataBoundProzentBox = False
         Me.tbxStop.EvrovanFormatEnabled = False
         Me.tbxStop.EvrovanFormatString = "#,##0.00"
-        Me.tbxStop.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Text
+        Me.tbxStop.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxStop.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxStop.EvrovanProzentAusgabeAktivieren = False
         Me.tbxStop.EvrovanProzentText = "0,00000"
@@ -147,7 +147,7 @@ Partial Class DatanormZeitErmitteln
         Me.tbxStart.EvrovanDataBoundProzentBox = False
         Me.tbxStart.EvrovanFormatEnabled = False
         Me.tbxStart.EvrovanFormatString = "#,##0.00"
-        Me.tbxStart.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Text
+        Me.tbxStart.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxStart.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxStart.EvrovanProzentAusgabeAktivieren = False
         Me.tbxStart.EvrovanProzentText = "0,00000"
@@ -171,7 +171,7 @@ Partial Class DatanormZeitErmitteln
         Me.tbxTestDatei.EvrovanDataBoundProzentBox = False
         Me.tbxTestDatei.EvrovanFormatEnabled = False
         Me.tbxTestDatei.EvrovanFormatString = "#,##0.00"
-        Me.tbxTestDatei.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Text
+        Me.tbxTestDatei.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxTestDatei.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxTestDatei.EvrovanProzentAusgabeAktivieren = False
         Me.tbxTestDatei.EvrovanProzentText = "0,00000"
@@ -202,7 +202,7 @@ Partial Class DatanormZeitErmitteln
         Me.btnTestStart.Location = New System.Drawing.Point(21, 184)
         Me.btnTestStart.Name = "btnTestStart"
         Me.btnTestStart.Size = New System.Drawing.Size(405, 67)
-        Me.btnTestStart.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.none
+        Me.btnTestStart.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnTestStart.EvrovanClickOnEnter = False
         Me.btnTestStart.EvrovanImageKey = Nothing
         Me.btnTestStart.TabIndex = 2
@@ -229,7 +229,7 @@ Partial Class DatanormZeitErmitteln
         Me.grdVergleichsRechner.EvrovanDGVColsNotInvisible = Nothing
         Me.grdVergleichsRechner.EvrovanDGVEditColumns = Nothing
         Me.grdVergleichsRechner.EvrovanDGVRegistryKey = "EvrovanForm_DataZeitTest"
-        Me.grdVergleichsRechner.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.none
+        Me.grdVergleichsRechner.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdVergleichsRechner.EvrovanDGVStyle = True
         Me.grdVergleichsRechner.TabIndex = 1
         '

@@ -84,10 +84,10 @@ Public Class DatanormZeitErmitteln
             If UtilInt.NZ(m_Dateigroesse) < 1 Then
                 EvrovanMsgBox.Show("Leider ist die Größe der Testdatei zu gering. Bitte ersetzen Sie diese durch die Originaldatei: EvrovanDataTest.001")
             ElseIf ZweiterDurchlauf OrElse EvrovanMsgBox.Show("Um den Test nicht zu verfälschen, sollten Sie  keine anderen Programme starten oder zu diesen wechseln",
-                                     EvrovanMsgBoxStyle.OkCancel,
+                                     EvrovanMsgBoxStyle.ButtonYesNoCustum,
                                      "Test jetzt starten",
                                      "Abbrechen",
-                                     "Datanorm Zeitmessung") = EvrovanMsgBoxResult.Yes Then
+                                     "Datanorm Zeitmessung") = EvrovanMsgBoxResult.EvrovanYes Then
                 'Testhändler
                 'Wenn erfolgreich, dann alle Aufzeichnungen des Händlers löschen
                 m_TestErfolgreich = False

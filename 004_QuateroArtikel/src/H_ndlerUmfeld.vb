@@ -53,11 +53,11 @@ Partial Public Class Artikel_Händler
 
 
         Select Case EvrovanMsgBox.Show("Soll die ausgewählte Firma aus der Liste gelöscht werden",
-             EvrovanMsgBoxStyle.YesNo,
+             EvrovanMsgBoxStyle.ButtonYesNo,
               "Löschen",
              "Abbrechen",
              "Datei aus Liste entfernen")
-            Case EvrovanMsgBoxResult.Yes
+            Case EvrovanMsgBoxResult.EvrovanYes
 
                 SqlConnector.RunSql("DELETE FROM Händler_DatanormOnline WHERE ID=" & m_HändlerFirmenID)
                 GrdWebFirmenSetzen()
@@ -135,7 +135,7 @@ Partial Public Class Artikel_Händler
 
         If tbxPW.Text <> tbxPW_Wieder.Text Then
             EvrovanMsgBox.Show("Die Eingaben stimmen nicht überein - bitte wiederholen Sie die Eingabe",
-                       EvrovanMsgBoxStyle.OkOnly)
+                       EvrovanMsgBoxStyle.ButtonOKOnly)
             blnRW = False
             tbxPW.Focus()
         Else
@@ -179,7 +179,7 @@ Partial Public Class Artikel_Händler
         If UtilString.NZ(SqlConnector.DLookUp("Passwort_IDS", "Händler_DatanormOnline", "ID=" & m_HändlerFirmenID)) = tbxPasswort_IDS.Text Then
             GrdWebFirmenSetzen()
         Else
-            EvrovanMsgBox.Show("Passwort konnte nicht gesetzt werden. Bitte wiederholen Sie die Eingabe", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Passwort konnte nicht gesetzt werden. Bitte wiederholen Sie die Eingabe", EvrovanMsgBoxStyle.ButtonOKOnly)
             tbxPasswort_IDS.Focus()
         End If
 
@@ -205,7 +205,7 @@ Partial Public Class Artikel_Händler
         If UtilString.NZ(SqlConnector.DLookUp("Passwort", "Händler_DatanormOnline", "ID=" & m_HändlerFirmenID)) = tbxPasswort.Text Then
             GrdWebFirmenSetzen()
         Else
-            EvrovanMsgBox.Show("Passwort konnte nicht gesetzt werden. Bitte wiederholen Sie die Eingabe", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Passwort konnte nicht gesetzt werden. Bitte wiederholen Sie die Eingabe", EvrovanMsgBoxStyle.ButtonOKOnly)
             tbxPasswort.Focus()
         End If
 
@@ -215,12 +215,12 @@ Partial Public Class Artikel_Händler
 
         If IsStringLeer(grdWebFirmen.SelectedRows(0).Cells("colFirmenNummer").Value) Then
 
-            EvrovanMsgBox.Show("Daten unvollständig - Firmennummer wurde nicht angegeben", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Daten unvollständig - Firmennummer wurde nicht angegeben", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 
 
-        If NumLeer(m_HändlerFirmenID) Then
+        If Basis.Datentypen.UtilInt.NumLeer(m_HändlerFirmenID) Then
             m_HändlerFirmenID = UtilInt.NZ(grdWebFirmen.SelectedRows(0).Cells("colID").Value, 0)
 
         End If
@@ -228,7 +228,7 @@ Partial Public Class Artikel_Händler
         If PassWortCheck(tbxPasswort, tbxPasswortWieder) = False Then
             Exit Sub
         End If
-        If NumLeer(m_HändlerFirmenID) Then
+        If Basis.Datentypen.UtilInt.NumLeer(m_HändlerFirmenID) Then
             Exit Sub
         End If
 
@@ -238,14 +238,14 @@ Partial Public Class Artikel_Händler
     Private Function WebDatenAusFormSpeichern(ByVal Art As String) As Boolean
         Dim BS As SqlShortUpdate
 
-        If NumLeer(m_HändlerFirmenID) Then
+        If Basis.Datentypen.UtilInt.NumLeer(m_HändlerFirmenID) Then
             Return False
         End If
 
         BS = New SqlShortUpdate("Händler_DatanormOnline", "ID=" & m_HändlerFirmenID)
         If Art = "DATANORM" Then
             If IsStringLeer(tbxDatanormKdNr.Text) OrElse IsStringLeer(tbxDatanormKdName.Text) Then
-                EvrovanMsgBox.Show("Datanorm Kundennummer / Benutzername nicht angegeben", EvrovanMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("Datanorm Kundennummer / Benutzername nicht angegeben", EvrovanMsgBoxStyle.ButtonOKOnly)
                 Return False
             End If
             BS.AddFeldWithValue("Benutzer", UtilString.NZ(tbxDatanormKdName.Text))
@@ -253,7 +253,7 @@ Partial Public Class Artikel_Händler
 
         ElseIf Art = "IDS" Then
             If IsStringLeer(tbxIDSKdNr.Text) OrElse IsStringLeer(tbxIDSKdName.Text) Then
-                EvrovanMsgBox.Show("IDS Kundennummer / Benutzername nicht angegeben", EvrovanMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("IDS Kundennummer / Benutzername nicht angegeben", EvrovanMsgBoxStyle.ButtonOKOnly)
                 Return False
             End If
             BS.AddFeldWithValue("KundenNummer_IDS", UtilString.NZ(tbxIDSKdNr.Text))
@@ -418,9 +418,9 @@ Partial Public Class Artikel_Händler
 
         If e.Button = MouseButtons.Right Then
             objPuM = New PopUp(Me)
-            objPuM.AddItem("Anlegen", AddressOf popUp_WebFirmenDazu_click, BearbeitungsStatus <> ArtikelHändlerStatus.Browse)
+            objPuM.AddItem("Anlegen", AddressOf popUp_WebFirmenDazu_click, BearbeitungsStatus <> ArtikelHändlerStatus.Ansehen)
 
-            objPuM.AddItem("Löschen", AddressOf popUp_WebFirmenWeg_click, BearbeitungsStatus <> ArtikelHändlerStatus.Browse)
+            objPuM.AddItem("Löschen", AddressOf popUp_WebFirmenWeg_click, BearbeitungsStatus <> ArtikelHändlerStatus.Ansehen)
 
             objPuM.AddItemSeperator()
 
@@ -451,7 +451,7 @@ Partial Public Class Artikel_Händler
         objPrWartung.EkPreiseRechnen()
 
         lngCount = CLng(UtilInt.NZ(SqlConnector.DCount("Nummer", "Artikel", "HKZ='" & Replace(m_Hkz, "'", "''") & "' AND EK<>0"), 0))
-        EvrovanMsgBox.Show(lngCount.ToString & " wurden berechnet", EvrovanMsgBoxStyle.OkOnly)
+        EvrovanMsgBox.Show(lngCount.ToString & " wurden berechnet", EvrovanMsgBoxStyle.ButtonOKOnly)
         Cursor = Cursors.Default
 
     End Sub
@@ -467,7 +467,7 @@ Partial Public Class Artikel_Händler
 
         objDateienGrid = New EvrovanDatanormDateienGridView()
         If grdWebFirmen.SelectedRows.Count <= 0 Then
-            EvrovanMsgBox.Show("Bitte wählen Sie durch anklicken die Firma aus, für die Sie IDS Zugangsdaten eingeben möchten", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Bitte wählen Sie durch anklicken die Firma aus, für die Sie IDS Zugangsdaten eingeben möchten", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 
@@ -476,22 +476,22 @@ Partial Public Class Artikel_Händler
         If PassWortCheck(tbxPasswort_IDS, tbxPasswort_IDSWieder) = False Then
             Exit Sub
         End If
-        If NumLeer(m_HändlerFirmenID) Then
+        If Basis.Datentypen.UtilInt.NumLeer(m_HändlerFirmenID) Then
             Exit Sub
         End If
 
         If IsStringLeer(grdWebFirmen.SelectedRows(0).Cells("colFirmenNummer").Value) Then
-            EvrovanMsgBox.Show("Daten unvollständig - Firmennummer wurde nicht angegeben", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Daten unvollständig - Firmennummer wurde nicht angegeben", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 
         If IsStringLeer(tbxIDSKdNr.Text) Then
-            EvrovanMsgBox.Show("Daten unvollständig - Kundennummer wurde nicht angegeben", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Daten unvollständig - Kundennummer wurde nicht angegeben", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 
         If IsStringLeer(tbxIDSKdName.Text) Then
-            EvrovanMsgBox.Show("Daten unvollständig - Benutzer wurde nicht angegeben", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Daten unvollständig - Benutzer wurde nicht angegeben", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 
@@ -502,9 +502,9 @@ Partial Public Class Artikel_Händler
                                        tbxIDSKdName.Text,
                                        strPasswort,
                                        Datanorm.OnlineZungangsArt.IDS) = False Then
-            EvrovanMsgBox.Show("Test fehlgeschlagen - Es konnten keine Daten empfangen werden", EvrovanMsgBoxStyle.Critical)
+            EvrovanMsgBox.Show("Test fehlgeschlagen - Es konnten keine Daten empfangen werden", EvrovanMsgBoxStyle.PictureCritical)
         Else
-            EvrovanMsgBox.Show("Test erfolgreich - IDS Warenkorb ist jetzt online. Einstellungen werden gespeichert", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Test erfolgreich - IDS Warenkorb ist jetzt online. Einstellungen werden gespeichert", EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
 
         IDSZugangSpeichern()

@@ -33,7 +33,7 @@ Partial Class LagerMain
 		Me.tbxLetzterVK.EvrovanDataBoundProzentBox = False
 		Me.tbxLetzterVK.EvrovanFormatEnabled = True
 		Me.tbxLetzterVK.EvrovanFormatString = "#,##0.00"
-		Me.tbxLetzterVK.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+		Me.tbxLetzterVK.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
 		Me.tbxLetzterVK.EvrovanOnFocusCursorOnTextEnd = False
 		Me.tbxLetzterVK.EvrovanOnFocusTextSelected = False
 		Me.tbxLetzterVK.EvrovanProzentAusgabeAktivieren = False
@@ -55,7 +55,7 @@ Partial Class LagerMain
 		Me.tbxEk.EvrovanDataBoundProzentBox = False
 		Me.tbxEk.EvrovanFormatEnabled = True
 		Me.tbxEk.EvrovanFormatString = "#,##0.00"
-		Me.tbxEk.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+		Me.tbxEk.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
 		Me.tbxEk.EvrovanOnFocusCursorOnTextEnd = False
 		Me.tbxEk.EvrovanOnFocusTextSelected = False
 		Me.tbxEk.EvrovanProzentAusgabeAktivieren = False
@@ -136,7 +136,7 @@ Partial Class LagerMain
 		Me.grdBewegungen.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn9)
 		Me.grdBewegungen.EvrovanDGVEditColumns = Nothing
 		Me.grdBewegungen.EvrovanDGVRegistryKey = "Lager_Bewegungen"
-		Me.grdBewegungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Standard
+		Me.grdBewegungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
 		Me.grdBewegungen.EvrovanDGVStyle = True
 		Me.grdBewegungen.TabIndex = 16
 		Me.grdBewegungen.TabStop = False
@@ -203,7 +203,7 @@ Partial Class LagerMain
 		Me.tbx_KostenRetoure.EvrovanDataBoundProzentBox = False
 		Me.tbx_KostenRetoure.EvrovanFormatEnabled = True
 		Me.tbx_KostenRetoure.EvrovanFormatString = "#,##0.00"
-		Me.tbx_KostenRetoure.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+		Me.tbx_KostenRetoure.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
 		Me.tbx_KostenRetoure.EvrovanOnFocusCursorOnTextEnd = False
 		Me.tbx_KostenRetoure.EvrovanOnFocusTextSelected = False
 		Me.tbx_KostenRetoure.EvrovanProzentAusgabeAktivieren = False
@@ -239,7 +239,7 @@ Partial Class LagerMain
 		Me.btnVorgangSuchen_ZuAb.Location = New System.Drawing.Point(252, 19)
 		Me.btnVorgangSuchen_ZuAb.Name = "btnVorgangSuchen_ZuAb"
 		Me.btnVorgangSuchen_ZuAb.Size = New System.Drawing.Size(26, 24)
-		Me.btnVorgangSuchen_ZuAb.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small26
+		Me.btnVorgangSuchen_ZuAb.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
 		Me.btnVorgangSuchen_ZuAb.EvrovanClickOnEnter = False
 		Me.btnVorgangSuchen_ZuAb.EvrovanImageKey = "Suchen"
 		Me.btnVorgangSuchen_ZuAb.TabIndex = 135
@@ -324,7 +324,7 @@ Partial Class LagerMain
 		Me.tbxMaterialSchein_ZuAb.EvrovanDataBoundProzentBox = False
 		Me.tbxMaterialSchein_ZuAb.EvrovanFormatEnabled = False
 		Me.tbxMaterialSchein_ZuAb.EvrovanFormatString = "#,##0.000"
-		Me.tbxMaterialSchein_ZuAb.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+		Me.tbxMaterialSchein_ZuAb.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
 		Me.tbxMaterialSchein_ZuAb.EvrovanOnFocusCursorOnTextEnd = False
 		Me.tbxMaterialSchein_ZuAb.EvrovanOnFocusTextSelected = False
 		Me.tbxMaterialSchein_ZuAb.EvrovanProzentAusgabeAktivieren = False
@@ -417,7 +417,7 @@ Partial Class LagerMain
 		Me.btnRegal.Location = New System.Drawing.Point(333, 387)
 		Me.btnRegal.Name = "btnRegal"
 		Me.btnRegal.Size = New System.Drawing.Size(105, 32)
-		Me.btnRegal.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Big
+		Me.btnRegal.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
 		Me.btnRegal.EvrovanClickOnEnter = False
 		Me.btnRegal.EvrovanImageKey = Nothing
 		Me.btnRegal.TabIndex = 11
@@ -432,7 +432,7 @@ Partial Class LagerMain
 		Me.btnBuchen.Location = New System.Drawing.Point(158, 387)
 		Me.btnBuchen.Name = "btnBuchen"
 		Me.btnBuchen.Size = New System.Drawing.Size(145, 32)
-		Me.btnBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+		Me.btnBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
 		Me.btnBuchen.EvrovanClickOnEnter = False
 		Me.btnBuchen.EvrovanImageKey = Nothing
 		Me.btnBuchen.TabIndex = 31
@@ -446,7 +446,7 @@ Partial Class LagerMain
 		Me.btnKommission.Location = New System.Drawing.Point(309, 202)
 		Me.btnKommission.Name = "btnKommission"
 		Me.btnKommission.Size = New System.Drawing.Size(26, 24)
-		Me.btnKommission.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small26
+		Me.btnKommission.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
 		Me.btnKommission.EvrovanClickOnEnter = False
 		Me.btnKommission.EvrovanImageKey = "Drucken"
 		Me.btnKommission.TabIndex = 10
@@ -460,7 +460,7 @@ Partial Class LagerMain
 		Me.btnLSSuchen.Location = New System.Drawing.Point(309, 174)
 		Me.btnLSSuchen.Name = "btnLSSuchen"
 		Me.btnLSSuchen.Size = New System.Drawing.Size(26, 24)
-		Me.btnLSSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small26
+		Me.btnLSSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
 		Me.btnLSSuchen.EvrovanClickOnEnter = False
 		Me.btnLSSuchen.EvrovanImageKey = "TabelleRot"
 		Me.btnLSSuchen.TabIndex = 29
@@ -477,7 +477,7 @@ Partial Class LagerMain
 		Me.tbxLieferscheinnummer.EvrovanDataBoundProzentBox = False
 		Me.tbxLieferscheinnummer.EvrovanFormatEnabled = False
 		Me.tbxLieferscheinnummer.EvrovanFormatString = "#,##0.000"
-		Me.tbxLieferscheinnummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+		Me.tbxLieferscheinnummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
 		Me.tbxLieferscheinnummer.EvrovanOnFocusCursorOnTextEnd = False
 		Me.tbxLieferscheinnummer.EvrovanOnFocusTextSelected = False
 		Me.tbxLieferscheinnummer.EvrovanProzentAusgabeAktivieren = False
@@ -570,7 +570,7 @@ Partial Class LagerMain
 		Me.tbxBuchMenge.EvrovanDataBoundProzentBox = False
 		Me.tbxBuchMenge.EvrovanFormatEnabled = True
 		Me.tbxBuchMenge.EvrovanFormatString = "#,##0.000"
-		Me.tbxBuchMenge.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+		Me.tbxBuchMenge.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
 		Me.tbxBuchMenge.EvrovanOnFocusCursorOnTextEnd = False
 		Me.tbxBuchMenge.EvrovanOnFocusTextSelected = False
 		Me.tbxBuchMenge.EvrovanProzentAusgabeAktivieren = False
@@ -598,7 +598,7 @@ Partial Class LagerMain
 		Me.tbxEinkaufGesamt.EvrovanDataBoundProzentBox = False
 		Me.tbxEinkaufGesamt.EvrovanFormatEnabled = True
 		Me.tbxEinkaufGesamt.EvrovanFormatString = "#,##0.00"
-		Me.tbxEinkaufGesamt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+		Me.tbxEinkaufGesamt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
 		Me.tbxEinkaufGesamt.EvrovanOnFocusCursorOnTextEnd = False
 		Me.tbxEinkaufGesamt.EvrovanOnFocusTextSelected = False
 		Me.tbxEinkaufGesamt.EvrovanProzentAusgabeAktivieren = False
@@ -617,7 +617,7 @@ Partial Class LagerMain
 		Me.tbxEinkaufEinzel.EvrovanDataBoundProzentBox = False
 		Me.tbxEinkaufEinzel.EvrovanFormatEnabled = True
 		Me.tbxEinkaufEinzel.EvrovanFormatString = "#,##0.00"
-		Me.tbxEinkaufEinzel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+		Me.tbxEinkaufEinzel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
 		Me.tbxEinkaufEinzel.EvrovanOnFocusCursorOnTextEnd = False
 		Me.tbxEinkaufEinzel.EvrovanOnFocusTextSelected = False
 		Me.tbxEinkaufEinzel.EvrovanProzentAusgabeAktivieren = False
@@ -645,7 +645,7 @@ Partial Class LagerMain
 		Me.tbxBuchungsDatum.EvrovanDataBoundProzentBox = False
 		Me.tbxBuchungsDatum.EvrovanFormatEnabled = False
 		Me.tbxBuchungsDatum.EvrovanFormatString = "#,##0.000"
-		Me.tbxBuchungsDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+		Me.tbxBuchungsDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
 		Me.tbxBuchungsDatum.EvrovanOnFocusCursorOnTextEnd = False
 		Me.tbxBuchungsDatum.EvrovanOnFocusTextSelected = False
 		Me.tbxBuchungsDatum.EvrovanProzentAusgabeAktivieren = False
@@ -743,7 +743,7 @@ Partial Class LagerMain
 		Me.tbxBestandLagerUmbuchen.EvrovanDataBoundProzentBox = False
 		Me.tbxBestandLagerUmbuchen.EvrovanFormatEnabled = True
 		Me.tbxBestandLagerUmbuchen.EvrovanFormatString = "#,##0.000"
-		Me.tbxBestandLagerUmbuchen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+		Me.tbxBestandLagerUmbuchen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
 		Me.tbxBestandLagerUmbuchen.EvrovanOnFocusCursorOnTextEnd = False
 		Me.tbxBestandLagerUmbuchen.EvrovanOnFocusTextSelected = True
 		Me.tbxBestandLagerUmbuchen.EvrovanProzentAusgabeAktivieren = False
@@ -770,7 +770,7 @@ Partial Class LagerMain
 		Me.btnUmbuchen.Location = New System.Drawing.Point(206, 121)
 		Me.btnUmbuchen.Name = "btnUmbuchen"
 		Me.btnUmbuchen.Size = New System.Drawing.Size(107, 70)
-		Me.btnUmbuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+		Me.btnUmbuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
 		Me.btnUmbuchen.EvrovanClickOnEnter = False
 		Me.btnUmbuchen.EvrovanImageKey = Nothing
 		Me.btnUmbuchen.TabIndex = 35
@@ -797,7 +797,7 @@ Partial Class LagerMain
 		Me.tbxUmbuchenMenge.EvrovanDataBoundProzentBox = False
 		Me.tbxUmbuchenMenge.EvrovanFormatEnabled = True
 		Me.tbxUmbuchenMenge.EvrovanFormatString = "#,##0.000"
-		Me.tbxUmbuchenMenge.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+		Me.tbxUmbuchenMenge.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
 		Me.tbxUmbuchenMenge.EvrovanOnFocusCursorOnTextEnd = False
 		Me.tbxUmbuchenMenge.EvrovanOnFocusTextSelected = False
 		Me.tbxUmbuchenMenge.EvrovanProzentAusgabeAktivieren = False
@@ -826,7 +826,7 @@ Partial Class LagerMain
 		Me.tbxUmbuchenDatum.EvrovanDataBoundProzentBox = False
 		Me.tbxUmbuchenDatum.EvrovanFormatEnabled = False
 		Me.tbxUmbuchenDatum.EvrovanFormatString = "#,##0.000"
-		Me.tbxUmbuchenDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+		Me.tbxUmbuchenDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
 		Me.tbxUmbuchenDatum.EvrovanOnFocusCursorOnTextEnd = False
 		Me.tbxUmbuchenDatum.EvrovanOnFocusTextSelected = False
 		Me.tbxUmbuchenDatum.EvrovanProzentAusgabeAktivieren = False

@@ -78,7 +78,7 @@ Partial Public Class LagerMain
         End If
 
         ' The status becomes Ansehen even when there was no record to save.
-        m_DatenStatus = MaskenStatus.Ansehen
+        m_DatenStatus = MaskenStatus.Gesehen
 
     End Sub
 
@@ -86,7 +86,7 @@ Partial Public Class LagerMain
 
         ' Only asks while creating or editing. If the save is rejected by PlausiCheck, the status
         ' stays as it was.
-        If m_DatenStatus = MaskenStatus.Anlegen Or m_DatenStatus = MaskenStatus.Bearbeiten Then
+        If m_DatenStatus = MaskenStatus.Übernehmen Or m_DatenStatus = MaskenStatus.Bearbeiten Then
             Dim intErg As Integer
             intErg = EvrovanMsgBox.Show("Ihre Änderungen wurden noch nicht gespeichert", MsgBoxStyle.YesNo, "Änderungen speicher", "verwerfen")
             If intErg = MsgBoxResult.Yes Then
@@ -94,7 +94,7 @@ Partial Public Class LagerMain
             Else
                 ' Discards only the pending edit of BS_Lager, not of BS_Bewegung.
                 BS_Lager.CancelEdit()
-                m_DatenStatus = MaskenStatus.Ansehen
+                m_DatenStatus = MaskenStatus.Gesehen
             End If
         End If
 
@@ -337,7 +337,7 @@ Partial Public Class LagerMain
             tbxLagerwert.Visible = True
             lblLagerWert.Visible = True
             ' EK based value rounded to two decimals.
-            tbxLagerwert.EvrovanText = UtilDouble.SetNachkomma(UtilDouble.NZ(clsLagerDaten.GetLagerWert(Quatero.Lager.Lager_Funktionen.DatenBerechnen.WertAls.EkWert)), 2)
+            tbxLagerwert.EvrovanText = UtilDouble.SetNachkomma(UtilDouble.NZ(clsLagerDaten.GetLagerWert(Quatero.Lager.Lager_Funktionen.DatenBerechnen.WertAls.ArtikelEk)), 2)
         Else
             lblLagerWert.Visible = False
             tbxLagerwert.Visible = False

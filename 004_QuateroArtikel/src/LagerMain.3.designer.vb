@@ -32,7 +32,7 @@ Partial Public Class LagerMain
         Me.btnVorgangSuchen_UGS.Location = New System.Drawing.Point(283, 52)
         Me.btnVorgangSuchen_UGS.Name = "btnVorgangSuchen_UGS"
         Me.btnVorgangSuchen_UGS.Size = New System.Drawing.Size(26, 24)
-        Me.btnVorgangSuchen_UGS.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SMALL
+        Me.btnVorgangSuchen_UGS.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnVorgangSuchen_UGS.EvrovanClickOnEnter = False
         Me.btnVorgangSuchen_UGS.EvrovanImageKey = "Suchen"
         Me.btnVorgangSuchen_UGS.TabIndex = 134
@@ -117,7 +117,7 @@ Partial Public Class LagerMain
         Me.tbxMaterialSchein_UGS.EvrovanDataBoundProzentBox = False
         Me.tbxMaterialSchein_UGS.EvrovanFormatEnabled = False
         Me.tbxMaterialSchein_UGS.EvrovanFormatString = "#,##0.000"
-        Me.tbxMaterialSchein_UGS.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.SYSTEMDefault
+        Me.tbxMaterialSchein_UGS.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxMaterialSchein_UGS.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxMaterialSchein_UGS.EvrovanOnFocusTextSelected = False
         Me.tbxMaterialSchein_UGS.EvrovanProzentAusgabeAktivieren = False
@@ -210,7 +210,7 @@ Partial Public Class LagerMain
         Me.btn_UGS_BisBestellnr.Location = New System.Drawing.Point(327, 313)
         Me.btn_UGS_BisBestellnr.Name = "btn_UGS_BisBestellnr"
         Me.btn_UGS_BisBestellnr.Size = New System.Drawing.Size(26, 24)
-        Me.btn_UGS_BisBestellnr.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SMALL
+        Me.btn_UGS_BisBestellnr.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btn_UGS_BisBestellnr.EvrovanClickOnEnter = False
         Me.btn_UGS_BisBestellnr.EvrovanImageKey = "Suchen"
         Me.btn_UGS_BisBestellnr.TabIndex = 132
@@ -222,7 +222,7 @@ Partial Public Class LagerMain
         Me.btn_UGS_VonBestellnr.Location = New System.Drawing.Point(192, 313)
         Me.btn_UGS_VonBestellnr.Name = "btn_UGS_VonBestellnr"
         Me.btn_UGS_VonBestellnr.Size = New System.Drawing.Size(26, 24)
-        Me.btn_UGS_VonBestellnr.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SMALL
+        Me.btn_UGS_VonBestellnr.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btn_UGS_VonBestellnr.EvrovanClickOnEnter = False
         Me.btn_UGS_VonBestellnr.EvrovanImageKey = "Suchen"
         Me.btn_UGS_VonBestellnr.TabIndex = 131
@@ -234,7 +234,7 @@ Partial Public Class LagerMain
         Me.btnKommissionDrucken_UGS.Location = New System.Drawing.Point(318, 184)
         Me.btnKommissionDrucken_UGS.Name = "btnKommissionDrucken_UGS"
         Me.btnKommissionDrucken_UGS.Size = New System.Drawing.Size(26, 24)
-        Me.btnKommissionDrucken_UGS.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SMALL
+        Me.btnKommissionDrucken_UGS.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnKommissionDrucken_UGS.EvrovanClickOnEnter = False
         Me.btnKommissionDrucken_UGS.EvrovanImageKey = "Drucken"
         Me.btnKommissionDrucken_UGS.TabIndex = 125
@@ -248,7 +248,7 @@ Partial Public Class LagerMain
         Me.btnLSSuchen_UGS.Location = New System.Drawing.Point(318, 156)
         Me.btnLSSuchen_UGS.Name = "btnLSSuchen_UGS"
         Me.btnLSSuchen_UGS.Size = New System.Drawing.Size(26, 24)
-        Me.btnLSSuchen_UGS.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SMALL
+        Me.btnLSSuchen_UGS.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnLSSuchen_UGS.EvrovanClickOnEnter = False
         Me.btnLSSuchen_UGS.EvrovanImageKey = "TabelleRot"
         Me.btnLSSuchen_UGS.TabIndex = 127
@@ -265,7 +265,7 @@ Partial Public Class LagerMain
         Me.tbxLieferscheinnummer_UGS.EvrovanDataBoundProzentBox = False
         Me.tbxLieferscheinnummer_UGS.EvrovanFormatEnabled = False
         Me.tbxLieferscheinnummer_UGS.EvrovanFormatString = "#,##0.000"
-        Me.tbxLieferscheinnummer_UGS.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.SYSTEMDefault
+        Me.tbxLieferscheinnummer_UGS.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxLieferscheinnummer_UGS.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxLieferscheinnummer_UGS.EvrovanOnFocusTextSelected = False
         Me.tbxLieferscheinnummer_UGS.EvrovanProzentAusgabeAktivieren = False
@@ -374,7 +374,7 @@ Partial Public Class LagerMain
         Me.tbxUGS_BisBestellNr.EvrovanDataBoundProzentBox = False
         Me.tbxUGS_BisBestellNr.EvrovanFormatEnabled = False
         Me.tbxUGS_BisBestellNr.EvrovanFormatString = "#,##0.000"
-        Me.tbxUGS_BisBestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.SYSTEMDefault
+        Me.tbxUGS_BisBestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxUGS_BisBestellNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxUGS_BisBestellNr.EvrovanOnFocusTextSelected = False
         Me.tbxUGS_BisBestellNr.EvrovanProzentAusgabeAktivieren = False
@@ -393,7 +393,7 @@ Partial Public Class LagerMain
         Me.tbxUGS_VonBestellNr.EvrovanDataBoundProzentBox = False
         Me.tbxUGS_VonBestellNr.EvrovanFormatEnabled = False
         Me.tbxUGS_VonBestellNr.EvrovanFormatString = "#,##0.000"
-        Me.tbxUGS_VonBestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.SYSTEMDefault
+        Me.tbxUGS_VonBestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxUGS_VonBestellNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxUGS_VonBestellNr.EvrovanOnFocusTextSelected = False
         Me.tbxUGS_VonBestellNr.EvrovanProzentAusgabeAktivieren = False
@@ -610,7 +610,7 @@ Partial Public Class LagerMain
         Me.tbxUGSDatum.EvrovanDataBoundProzentBox = False
         Me.tbxUGSDatum.EvrovanFormatEnabled = False
         Me.tbxUGSDatum.EvrovanFormatString = "#,##0.000"
-        Me.tbxUGSDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.SYSTEMDefault
+        Me.tbxUGSDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxUGSDatum.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxUGSDatum.EvrovanOnFocusTextSelected = False
         Me.tbxUGSDatum.EvrovanProzentAusgabeAktivieren = False
@@ -634,7 +634,7 @@ Partial Public Class LagerMain
         Me.btnUGSStart.Location = New System.Drawing.Point(11, 372)
         Me.btnUGSStart.Name = "btnUGSStart"
         Me.btnUGSStart.Size = New System.Drawing.Size(458, 28)
-        Me.btnUGSStart.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.MEDIUM
+        Me.btnUGSStart.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnUGSStart.EvrovanClickOnEnter = False
         Me.btnUGSStart.EvrovanImageKey = Nothing
         Me.btnUGSStart.TabIndex = 45
@@ -665,7 +665,7 @@ Partial Public Class LagerMain
         Me.btnImExport.Location = New System.Drawing.Point(147, 364)
         Me.btnImExport.Name = "btnImExport"
         Me.btnImExport.Size = New System.Drawing.Size(226, 48)
-        Me.btnImExport.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.MEDIUM
+        Me.btnImExport.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnImExport.EvrovanClickOnEnter = False
         Me.btnImExport.EvrovanImageKey = Nothing
         Me.btnImExport.TabIndex = 117
@@ -722,7 +722,7 @@ Partial Public Class LagerMain
         Me.EvrovanButton6.Location = New System.Drawing.Point(147, 310)
         Me.EvrovanButton6.Name = "EvrovanButton6"
         Me.EvrovanButton6.Size = New System.Drawing.Size(226, 48)
-        Me.EvrovanButton6.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.MEDIUM
+        Me.EvrovanButton6.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.EvrovanButton6.EvrovanClickOnEnter = False
         Me.EvrovanButton6.EvrovanImageKey = Nothing
         Me.EvrovanButton6.TabIndex = 51
@@ -734,7 +734,7 @@ Partial Public Class LagerMain
         Me.btnVKPreiseCheck.Location = New System.Drawing.Point(147, 256)
         Me.btnVKPreiseCheck.Name = "btnVKPreiseCheck"
         Me.btnVKPreiseCheck.Size = New System.Drawing.Size(226, 48)
-        Me.btnVKPreiseCheck.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.MEDIUM
+        Me.btnVKPreiseCheck.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnVKPreiseCheck.EvrovanClickOnEnter = False
         Me.btnVKPreiseCheck.EvrovanImageKey = Nothing
         Me.btnVKPreiseCheck.TabIndex = 50
@@ -746,7 +746,7 @@ Partial Public Class LagerMain
         Me.btnEK_Preise.Location = New System.Drawing.Point(147, 180)
         Me.btnEK_Preise.Name = "btnEK_Preise"
         Me.btnEK_Preise.Size = New System.Drawing.Size(226, 48)
-        Me.btnEK_Preise.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.MEDIUM
+        Me.btnEK_Preise.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnEK_Preise.EvrovanClickOnEnter = False
         Me.btnEK_Preise.EvrovanImageKey = Nothing
         Me.btnEK_Preise.TabIndex = 49
@@ -758,7 +758,7 @@ Partial Public Class LagerMain
         Me.btnEkPreiseCheck.Location = New System.Drawing.Point(147, 70)
         Me.btnEkPreiseCheck.Name = "btnEkPreiseCheck"
         Me.btnEkPreiseCheck.Size = New System.Drawing.Size(226, 48)
-        Me.btnEkPreiseCheck.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.MEDIUM
+        Me.btnEkPreiseCheck.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnEkPreiseCheck.EvrovanClickOnEnter = False
         Me.btnEkPreiseCheck.EvrovanImageKey = Nothing
         Me.btnEkPreiseCheck.TabIndex = 48
@@ -770,7 +770,7 @@ Partial Public Class LagerMain
         Me.btnKonsistenzCheck.Location = New System.Drawing.Point(147, 16)
         Me.btnKonsistenzCheck.Name = "btnKonsistenzCheck"
         Me.btnKonsistenzCheck.Size = New System.Drawing.Size(226, 48)
-        Me.btnKonsistenzCheck.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.MEDIUM
+        Me.btnKonsistenzCheck.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnKonsistenzCheck.EvrovanClickOnEnter = False
         Me.btnKonsistenzCheck.EvrovanImageKey = Nothing
         Me.btnKonsistenzCheck.TabIndex = 46
@@ -839,7 +839,7 @@ Partial Public Class LagerMain
         Me.btnLsSuche_Scanner.Location = New System.Drawing.Point(344, 171)
         Me.btnLsSuche_Scanner.Name = "btnLsSuche_Scanner"
         Me.btnLsSuche_Scanner.Size = New System.Drawing.Size(26, 24)
-        Me.btnLsSuche_Scanner.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SMALL
+        Me.btnLsSuche_Scanner.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnLsSuche_Scanner.EvrovanClickOnEnter = False
         Me.btnLsSuche_Scanner.EvrovanImageKey = "TabelleRot"
         Me.btnLsSuche_Scanner.TabIndex = 134
@@ -856,7 +856,7 @@ Partial Public Class LagerMain
         Me.tbxLieferscheinnummer_Scanner.EvrovanDataBoundProzentBox = False
         Me.tbxLieferscheinnummer_Scanner.EvrovanFormatEnabled = False
         Me.tbxLieferscheinnummer_Scanner.EvrovanFormatString = "#,##0.000"
-        Me.tbxLieferscheinnummer_Scanner.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.SYSTEMDefault
+        Me.tbxLieferscheinnummer_Scanner.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxLieferscheinnummer_Scanner.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxLieferscheinnummer_Scanner.EvrovanOnFocusTextSelected = False
         Me.tbxLieferscheinnummer_Scanner.EvrovanProzentAusgabeAktivieren = False
@@ -884,7 +884,7 @@ Partial Public Class LagerMain
         Me.tbxScannerDatum.EvrovanDataBoundProzentBox = False
         Me.tbxScannerDatum.EvrovanFormatEnabled = False
         Me.tbxScannerDatum.EvrovanFormatString = "#,##0.000"
-        Me.tbxScannerDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.SYSTEMDefault
+        Me.tbxScannerDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxScannerDatum.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxScannerDatum.EvrovanOnFocusTextSelected = False
         Me.tbxScannerDatum.EvrovanProzentAusgabeAktivieren = False

@@ -30,7 +30,7 @@ Partial Public Class LagerMain
         Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnAuswertung)
         Me.EvrovanFormContorlsEnabledOption.ControlsDoNotEnabledSetzen.Add(btnLagerDazu)
         ' Creating stock records needs its own permission, separate from the permission to edit.
-        btnLagerDazu.Enabled = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.LagerArtikelAnlegen)
+        btnLagerDazu.Enabled = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Warenlogistik_Lagerführung)
         btnAuswertung.Enabled = True
 
         PreisPer.Enabled = False
@@ -46,7 +46,7 @@ Partial Public Class LagerMain
         tbxDurchEK.Enabled = False
         tbxEk.Enabled = False
 
-        btnRegal.Visible = CType(VorgabenVerwalten.globalVorgaben, Artikel_GlobalVar).ObveroRegal
+        btnRegal.Visible = CType(VorgabenVerwalten.globalVorgaben, Artikel_GlobalVar).InterexRegal
 
     End Sub
 
@@ -84,7 +84,7 @@ Partial Public Class LagerMain
 
     Private Sub ControlsBesetzen()
         m_ArtikelMain = TryCast(m_Hauptform.ArtikelBearbeitung.SubForm, ArtikelMain)
-        Dim ArtikelControls As New Suchen.Artikel_FormularControls
+        Dim ArtikelControls As New Artikel_FormularControls
 
         ArtikelControls.LagerComboSetzen(cbxLager, False)
 
@@ -127,7 +127,7 @@ Partial Public Class LagerMain
         ' A booking quantity of 1 is the default.
         tbxBuchMenge.Text = 1
         tbxLagerDispoInfo.Visible = False
-        btnLagerDazu.Enabled = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.LagerArtikelAnlegen)
+        btnLagerDazu.Enabled = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Warenlogistik_Lagerführung)
         EkFelderSichtbarSetzen(True)
         'Bewegung ZuAb
         tbxMaterialSchein_ZuAb.Text = ""
@@ -235,8 +235,8 @@ Partial Public Class LagerMain
     End Sub
 
     Private Sub Bearbeiten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bearbeiten.Click
-        If Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Lager) Then
-            EvrovanMsgBox.Show("Sie haben nicht die Berechtigung um Lagerartikel zu bearbeiten", EvrovanMsgBoxStyle.OkOnly)
+        If Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Warenlogistik_Lagerführung) Then
+            EvrovanMsgBox.Show("Sie haben nicht die Berechtigung um Lagerartikel zu bearbeiten", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
         ' The button caption doubles as the mode flag: "&Bearbeiten" means the form is in view
@@ -322,7 +322,7 @@ Partial Public Class LagerMain
             ' No record is created without a selected warehouse. The selection becomes the current
             ' warehouse.
             If UtilInt.NumLeer(cbxLager.SelectedValue) Then
-                EvrovanMsgBox.Show("Bitte wählen Sie zuerst ein Lager aus", EvrovanMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("Bitte wählen Sie zuerst ein Lager aus", EvrovanMsgBoxStyle.ButtonOKOnly)
                 cbxLager.Focus()
                 Exit Sub
             End If
@@ -349,14 +349,14 @@ Partial Public Class LagerMain
         ' DefaultButton2 makes "nicht ändern" the default, so pressing Enter books nothing. Only a
         ' Yes answer books; the refresh below runs either way.
         Dim MsgBoxResult As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Sie beabsichtigen den Lagerbestand neu festzulegen. Diese Bestandsveränderung wird in den Bewegungen protokolliert",
-                                                             EvrovanMsgBoxStyle.Exclamation Or EvrovanMsgBoxStyle.DefaultButton2,
+                                                             EvrovanMsgBoxStyle.PictureExclamation Or EvrovanMsgBoxStyle.DefaultButtonNo,
                                                              "Bestand verändern",
                                                              "nicht ändern",
                                                              "Artikel_lager",
                                                              "Abolutbestand",
                                                              "Neuen Bestandsdaten buchen")
 
-        If MsgBoxResult = EvrovanMsgBoxResult.Yes Then
+        If MsgBoxResult = EvrovanMsgBoxResult.EvrovanYes Then
             Dim Buchen As New Buchen(True)
 
             Buchen.Lager = AktuellesLager

@@ -159,7 +159,7 @@ Partial Class LagerMain
         Me.tbxAbgewertetAuf.EvrovanDataBoundProzentBox = False
         Me.tbxAbgewertetAuf.EvrovanFormatEnabled = True
         Me.tbxAbgewertetAuf.EvrovanFormatString = "#,##0.000"
-        Me.tbxAbgewertetAuf.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanDecimal
+        Me.tbxAbgewertetAuf.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxAbgewertetAuf.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxAbgewertetAuf.EvrovanOnFocusTextSelected = False
         Me.tbxAbgewertetAuf.EvrovanProzentAusgabeAktivieren = False
@@ -187,7 +187,7 @@ Partial Class LagerMain
         Me.tbxInventurbestand.EvrovanDataBoundProzentBox = False
         Me.tbxInventurbestand.EvrovanFormatEnabled = True
         Me.tbxInventurbestand.EvrovanFormatString = "#,##0.000"
-        Me.tbxInventurbestand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanDecimal
+        Me.tbxInventurbestand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxInventurbestand.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxInventurbestand.EvrovanOnFocusTextSelected = False
         Me.tbxInventurbestand.EvrovanProzentAusgabeAktivieren = False
@@ -286,7 +286,7 @@ Partial Class LagerMain
         Me.grdBestellungen.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn12)
         Me.grdBestellungen.EvrovanDGVEditColumns = Nothing
         Me.grdBestellungen.EvrovanDGVRegistryKey = "Artikel_Main_Bestellungen"
-        Me.grdBestellungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Standard
+        Me.grdBestellungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdBestellungen.EvrovanDGVStyle = True
         Me.grdBestellungen.TabIndex = 1701
         '
@@ -370,7 +370,7 @@ Partial Class LagerMain
         Me.grdVerplant.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn21)
         Me.grdVerplant.EvrovanDGVEditColumns = Nothing
         Me.grdVerplant.EvrovanDGVRegistryKey = "Artikel_Main_Verplant"
-        Me.grdVerplant.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Standard
+        Me.grdVerplant.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdVerplant.EvrovanDGVStyle = True
         Me.grdVerplant.TabIndex = 1703
         '
@@ -410,7 +410,7 @@ Partial Class LagerMain
         Me.grdUnterArtikel.EvrovanDGVColsNotInvisible = Nothing
         Me.grdUnterArtikel.EvrovanDGVEditColumns = Nothing
         Me.grdUnterArtikel.EvrovanDGVRegistryKey = ""
-        Me.grdUnterArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.DisplayIndex
+        Me.grdUnterArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.grdUnterArtikel.TabIndex = 1401
         Me.grdUnterArtikel.TabStop = False
         '
@@ -545,7 +545,7 @@ Partial Class LagerMain
         Me.grdBestaendeInLager.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn30)
         Me.grdBestaendeInLager.EvrovanDGVEditColumns = Nothing
         Me.grdBestaendeInLager.EvrovanDGVRegistryKey = "Artikel_Main_Verplant"
-        Me.grdBestaendeInLager.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Standard
+        Me.grdBestaendeInLager.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdBestaendeInLager.EvrovanDGVStyle = True
         Me.grdBestaendeInLager.TabIndex = 1704
         Me.ToolTip1.SetToolTip(Me.grdBestaendeInLager, "Zeig die Bestände es aktuell ausgewählten Artikel in allen Lagern an")
@@ -594,7 +594,7 @@ Partial Class LagerMain
         Me.EvrovanFormBackupTop = -71
         Me.EvrovanFormControlsEnabledSetzen = True
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.LAGER_HAUPTMASKE
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Artikel
         Me.EvrovanFormModul = Quatero.Basis.FormsCore.EvrovanFormModul.Artikel
         Me.EvrovanFormEvrovanKeyDownEnabled = True
         Me.EvrovanFormTabWithEnterEnabled = True

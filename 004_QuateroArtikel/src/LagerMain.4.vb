@@ -131,7 +131,7 @@ Partial Public Class LagerMain
             Case TabBewegung.Name
                 ' Display and create modes use the read-only movement grid. Every other status
                 ' loads the editable one.
-                If BearbeitungsStatus = ArtikelStatus.Anzeigen _
+                If BearbeitungsStatus = ArtikelStatus.Ansehen _
                     OrElse BearbeitungsStatus = ArtikelStatus.Anlegen Then
                     grdBewegungenBesetzen_Anzeige()
                 Else
@@ -188,7 +188,7 @@ Partial Public Class LagerMain
                 End If
                 ' Only the first button ("akzeptieren und buchen") gives True. Cancelling the
                 ' dialog returns False and the booking is not made.
-                EinkaufspreisPrüfen = EvrovanMsgBox.Show("Achtung - Der von Ihnen eingegebene Ek weicht um " & Abw & "% vom durchschnittlichen EK ab", EvrovanMsgBoxStyle.YesNo, "Preisabweichnung aktzepzieren und buchen", "Abbrechen", "Achtung - Preisabweichung") = EvrovanMsgBoxResult.Yes
+                EinkaufspreisPrüfen = EvrovanMsgBox.Show("Achtung - Der von Ihnen eingegebene Ek weicht um " & Abw & "% vom durchschnittlichen EK ab", EvrovanMsgBoxStyle.ButtonYesNo, "Preisabweichnung aktzepzieren und buchen", "Abbrechen", "Achtung - Preisabweichung") = EvrovanMsgBoxResult.EvrovanYes
             End If
         End If
     End Function
@@ -200,9 +200,9 @@ Partial Public Class LagerMain
 
         ' Option 1 is an incoming booking and any other value is an outgoing one.
         If grpBuchungsart.GetSelectedValue = 1 Then
-            Buch.BuchungsArt = Buchen.BuchArt.Eingang
+            Buch.BuchungsArt = Buchen.BuchArt.Zugang
         Else
-            Buch.BuchungsArt = Buchen.BuchArt.Ausgang
+            Buch.BuchungsArt = Buchen.BuchArt.Abgang
         End If
 
         'Umbuchungseinträge in KStDaten hinzufügen
@@ -211,10 +211,10 @@ Partial Public Class LagerMain
             ' When cost centre booking is active, the project/regie number and the cost centre are
             ' both required. Each missing value stops the booking before anything is written.
             If UtilString.IsStringLeer(cbxFakturaArt_ZuAb.Text) Then
-                EvrovanMsgBox.Show("Bitte geben Sie eine Projekt / Regie Nummer an, oder enfernen Sie den Haken 'aktiv' bei der Kostenstellenbuchung", EvrovanMsgBoxStyle.OkOnly) : Exit Sub
+                EvrovanMsgBox.Show("Bitte geben Sie eine Projekt / Regie Nummer an, oder enfernen Sie den Haken 'aktiv' bei der Kostenstellenbuchung", EvrovanMsgBoxStyle.ButtonOKOnly) : Exit Sub
             End If
             If UtilString.IsStringLeer(cbxKstStelle_ZuAb.Text) Then
-                EvrovanMsgBox.Show("Bitte geben Sie eine Kostenstelle an, oder enfernen Sie den Haken 'aktiv' bei der Kostenstellenbuchung", EvrovanMsgBoxStyle.OkOnly) : Exit Sub
+                EvrovanMsgBox.Show("Bitte geben Sie eine Kostenstelle an, oder enfernen Sie den Haken 'aktiv' bei der Kostenstellenbuchung", EvrovanMsgBoxStyle.ButtonOKOnly) : Exit Sub
             End If
 
             Buch.ProjektNummer = cbxFakturaArt_ZuAb.Text
@@ -292,7 +292,7 @@ Partial Public Class LagerMain
 
             ' The confirmation appears only when Umbuchen reports success. Stock is redisplayed
             ' either way.
-            If Buch.Umbuchen(UtilInt.NZ(cbxUmbuchenLager.SelectedValue)) Then EvrovanMsgBox.Show("Mengen wurde umgebucht", EvrovanMsgBoxStyle.OkOnly)
+            If Buch.Umbuchen(UtilInt.NZ(cbxUmbuchenLager.SelectedValue)) Then EvrovanMsgBox.Show("Mengen wurde umgebucht", EvrovanMsgBoxStyle.ButtonOKOnly)
             ' The default stock is refreshed first, then the target warehouse below.
             AktuellenBestandAnzeigen(0)
             'Nicht nur Hauptlager, da wenn gleicher BEstand, sonst wird bei falschem Lager abgezogen
@@ -339,8 +339,8 @@ Partial Public Class LagerMain
             If KstAktiv_UGS.Checked Then
                 ' A missing project number or cost centre leaves before any of the UGS bookings
                 ' below run.
-                If UtilString.IsStringLeer(cbxFakturaArt_UGS.Text) Then EvrovanMsgBox.Show("Bitte geben Sie eine Projekt / Regie Nummer an, oder enfernen Sie den Haken 'aktiv' bei der Kostenstellenbuchung", EvrovanMsgBoxStyle.OkOnly) : Exit Sub
-                If UtilString.IsStringLeer(cbxKstStelle_UGS.Text) Then EvrovanMsgBox.Show("Bitte geben Sie eine Kostenstelle an, oder enfernen Sie den Haken 'aktiv' bei der Kostenstellenbuchung", EvrovanMsgBoxStyle.OkOnly) : Exit Sub
+                If UtilString.IsStringLeer(cbxFakturaArt_UGS.Text) Then EvrovanMsgBox.Show("Bitte geben Sie eine Projekt / Regie Nummer an, oder enfernen Sie den Haken 'aktiv' bei der Kostenstellenbuchung", EvrovanMsgBoxStyle.ButtonOKOnly) : Exit Sub
+                If UtilString.IsStringLeer(cbxKstStelle_UGS.Text) Then EvrovanMsgBox.Show("Bitte geben Sie eine Kostenstelle an, oder enfernen Sie den Haken 'aktiv' bei der Kostenstellenbuchung", EvrovanMsgBoxStyle.ButtonOKOnly) : Exit Sub
 
                 Buch.ProjektNummer = cbxFakturaArt_UGS.Text
                 Buch.Kostenstelle = cbxKstStelle_UGS.Text
@@ -355,14 +355,14 @@ Partial Public Class LagerMain
 
             Select Case grpUGSArt.GetSelectedValue()
                 Case 1
-                    Buch.ArtikelUgsBuchen(Buchen.BuchArt.Eingang, 0)
+                    Buch.ArtikelUgsBuchen(Buchen.BuchArt.Zugang, 0)
                 Case 2
-                    Buch.ArtikelUgsBuchen(Buchen.BuchArt.Ausgang, 0)
+                    Buch.ArtikelUgsBuchen(Buchen.BuchArt.Abgang, 0)
                 Case 3
                     ' Mode 3 books the quantities into the selected "Auf" warehouse and out of the
                     ' current one.
-                    Buch.ArtikelUgsBuchen(Buchen.BuchArt.Eingang, CInt(cbxUGSLagerAuf.SelectedValue))
-                    Buch.ArtikelUgsBuchen(Buchen.BuchArt.Ausgang, AktuellesLager)
+                    Buch.ArtikelUgsBuchen(Buchen.BuchArt.Zugang, CInt(cbxUGSLagerAuf.SelectedValue))
+                    Buch.ArtikelUgsBuchen(Buchen.BuchArt.Abgang, AktuellesLager)
                 Case 4
                     ' Mode 4 routes through the main warehouse. Stock goes out of the current
                     ' warehouse, into and out of the main warehouse, then into the target. This
@@ -372,18 +372,18 @@ Partial Public Class LagerMain
                         ' chain would book on the same warehouse twice. Only a message is shown
                         ' and nothing is booked.
                         If VorgabenVerwalten.globalVorgaben().Hauptlager = AktuellesLager OrElse VorgabenVerwalten.globalVorgaben().Hauptlager = cbxUGSLagerAuf.SelectedValue Then
-                            EvrovanMsgBox.Show("Wenn Sie Buchungen über das Hauptlager vornehmen möchten, dann darf das Hauptlager weder das aktuelle noch das 'Auf Lager' sein", EvrovanMsgBoxStyle.OkOnly)
+                            EvrovanMsgBox.Show("Wenn Sie Buchungen über das Hauptlager vornehmen möchten, dann darf das Hauptlager weder das aktuelle noch das 'Auf Lager' sein", EvrovanMsgBoxStyle.ButtonOKOnly)
                         Else
-                            Buch.ArtikelUgsBuchen(Buchen.BuchArt.Ausgang, AktuellesLager)
-                            Buch.ArtikelUgsBuchen(Buchen.BuchArt.Eingang, VorgabenVerwalten.globalVorgaben().Hauptlager)
-                            Buch.ArtikelUgsBuchen(Buchen.BuchArt.Ausgang, VorgabenVerwalten.globalVorgaben().Hauptlager)
-                            Buch.ArtikelUgsBuchen(Buchen.BuchArt.Eingang, CInt(cbxUGSLagerAuf.SelectedValue))
+                            Buch.ArtikelUgsBuchen(Buchen.BuchArt.Abgang, AktuellesLager)
+                            Buch.ArtikelUgsBuchen(Buchen.BuchArt.Zugang, VorgabenVerwalten.globalVorgaben().Hauptlager)
+                            Buch.ArtikelUgsBuchen(Buchen.BuchArt.Abgang, VorgabenVerwalten.globalVorgaben().Hauptlager)
+                            Buch.ArtikelUgsBuchen(Buchen.BuchArt.Zugang, CInt(cbxUGSLagerAuf.SelectedValue))
                         End If
                     Else
-                        EvrovanMsgBox.Show("Es wurde noch kein Hauptlager definiert. Bitte legen Sie dieses in den Programmeinstellungen-Artikel fest", EvrovanMsgBoxStyle.OkOnly)
+                        EvrovanMsgBox.Show("Es wurde noch kein Hauptlager definiert. Bitte legen Sie dieses in den Programmeinstellungen-Artikel fest", EvrovanMsgBoxStyle.ButtonOKOnly)
                     End If
                 Case 5
-                    Buch.ArtikelUgsBuchen(Buchen.BuchArt.Korrektur, 0)
+                    Buch.ArtikelUgsBuchen(Buchen.BuchArt.Absolut, 0)
             End Select
             AktuellenBestandAnzeigen(0)
         End If
@@ -401,9 +401,9 @@ Partial Public Class LagerMain
 
         Select Case grpUGSArt.GetSelectedValue()
             Case 6 'Bestände für Händler in einer Datei
-                Schnitt.AusgabeArt = Schnittstellen.eAusgabeArt.e_Bereich
+                Schnitt.AusgabeArt = Schnittstellen.eAusgabeArt.Bestand
             Case 7
-                Schnitt.AusgabeArt = Schnittstellen.eAusgabeArt.e_Menge
+                Schnitt.AusgabeArt = Schnittstellen.eAusgabeArt.Minimal
                 ' The quantity output option is passed only in mode 7.
                 Schnitt.MengenAusgabe = grpUGS_LagerMengen.GetSelectedValue()
         End Select
@@ -446,20 +446,20 @@ Partial Public Class LagerMain
         Dim lr As New Lager_Funktionen
 
         If UtilString.IsStringLeer(cbxWartungHändler.Text) Then
-            EvrovanMsgBox.Show("Bitte geben Sie den Händler an, für den die Preise neu kalkuliert werden sollen", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Bitte geben Sie den Händler an, für den die Preise neu kalkuliert werden sollen", EvrovanMsgBoxStyle.ButtonOKOnly)
             cbxWartungHändler.Focus()
             Exit Sub
         End If
 
         ' The recalculation for all articles of the dealer runs only after an explicit Yes.
         If EvrovanMsgBox.Show("Die Preiskalkulation für den Händler: " & cbxWartungHändler.Text &
-                           " jetzt durchführen. Eine Sicherung der Datenbank wird empfohlen", EvrovanMsgBoxStyle.YesNo,
-                           "Kalkulation durchführen", "Abbrechen", "Artikel Preise kalkulieren") <> EvrovanMsgBoxResult.Yes Then _
+                           " jetzt durchführen. Eine Sicherung der Datenbank wird empfohlen", EvrovanMsgBoxStyle.ButtonYesNo,
+                           "Kalkulation durchführen", "Abbrechen", "Artikel Preise kalkulieren") <> EvrovanMsgBoxResult.EvrovanYes Then _
             Exit Sub
 
         lr.Hkz = cbxWartungHändler.Text
         lr.Lager_DurchEkBerechnen_AlleArtikel()
-        EvrovanMsgBox.Show("Die Berechnung wurde beendet", EvrovanMsgBoxStyle.OkOnly)
+        EvrovanMsgBox.Show("Die Berechnung wurde beendet", EvrovanMsgBoxStyle.ButtonOKOnly)
     End Sub
 
     Private Sub EvrovanButton5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnVKPreiseCheck.Click

@@ -287,7 +287,7 @@ Partial Class LagerMain
         Me.btnAuswertung.Location = New System.Drawing.Point(307, 18)
         Me.btnAuswertung.Name = "btnAuswertung"
         Me.btnAuswertung.Size = New System.Drawing.Size(26, 24)
-        Me.btnAuswertung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnAuswertung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAuswertung.EvrovanClickOnEnter = False
         Me.btnAuswertung.EvrovanImageKey = "Berichte"
         Me.btnAuswertung.TabIndex = 100
@@ -302,7 +302,7 @@ Partial Class LagerMain
         Me.btnLagerDazu.Location = New System.Drawing.Point(275, 19)
         Me.btnLagerDazu.Name = "btnLagerDazu"
         Me.btnLagerDazu.Size = New System.Drawing.Size(26, 24)
-        Me.btnLagerDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnLagerDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnLagerDazu.EvrovanClickOnEnter = False
         Me.btnLagerDazu.EvrovanImageKey = "Konfiguration"
         Me.btnLagerDazu.TabIndex = 98
@@ -318,7 +318,7 @@ Partial Class LagerMain
         Me.tbxLagerwert.EvrovanDataBoundProzentBox = False
         Me.tbxLagerwert.EvrovanFormatEnabled = True
         Me.tbxLagerwert.EvrovanFormatString = "#,##0.00"
-        Me.tbxLagerwert.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AsDouble
+        Me.tbxLagerwert.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxLagerwert.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxLagerwert.EvrovanOnFocusTextSelected = False
         Me.tbxLagerwert.EvrovanProzentAusgabeAktivieren = False
@@ -365,7 +365,7 @@ Partial Class LagerMain
         Me.tbxOptBestand.EvrovanDataBoundProzentBox = False
         Me.tbxOptBestand.EvrovanFormatEnabled = True
         Me.tbxOptBestand.EvrovanFormatString = "#,##0.000"
-        Me.tbxOptBestand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AsDouble
+        Me.tbxOptBestand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxOptBestand.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxOptBestand.EvrovanOnFocusTextSelected = False
         Me.tbxOptBestand.EvrovanProzentAusgabeAktivieren = False
@@ -384,7 +384,7 @@ Partial Class LagerMain
         Me.tbxMaxBestand.EvrovanDataBoundProzentBox = False
         Me.tbxMaxBestand.EvrovanFormatEnabled = True
         Me.tbxMaxBestand.EvrovanFormatString = "#,##0.000"
-        Me.tbxMaxBestand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AsDouble
+        Me.tbxMaxBestand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxMaxBestand.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxMaxBestand.EvrovanOnFocusTextSelected = False
         Me.tbxMaxBestand.EvrovanProzentAusgabeAktivieren = False
@@ -404,7 +404,7 @@ Partial Class LagerMain
         Me.tbxAktuell.EvrovanDataBoundProzentBox = False
         Me.tbxAktuell.EvrovanFormatEnabled = True
         Me.tbxAktuell.EvrovanFormatString = "#,##0.000"
-        Me.tbxAktuell.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AsDouble
+        Me.tbxAktuell.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxAktuell.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxAktuell.EvrovanOnFocusTextSelected = True
         Me.tbxAktuell.EvrovanProzentAusgabeAktivieren = False
@@ -424,7 +424,7 @@ Partial Class LagerMain
         Me.tbxMinBestand.EvrovanDataBoundProzentBox = False
         Me.tbxMinBestand.EvrovanFormatEnabled = True
         Me.tbxMinBestand.EvrovanFormatString = "#,##0.000"
-        Me.tbxMinBestand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AsDouble
+        Me.tbxMinBestand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxMinBestand.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxMinBestand.EvrovanOnFocusTextSelected = False
         Me.tbxMinBestand.EvrovanProzentAusgabeAktivieren = False
@@ -490,7 +490,7 @@ Partial Class LagerMain
         Me.tbxVerkaufteMenge.EvrovanDataBoundProzentBox = False
         Me.tbxVerkaufteMenge.EvrovanFormatEnabled = True
         Me.tbxVerkaufteMenge.EvrovanFormatString = "#,##0.000"
-        Me.tbxVerkaufteMenge.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AsDouble
+        Me.tbxVerkaufteMenge.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxVerkaufteMenge.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxVerkaufteMenge.EvrovanOnFocusTextSelected = False
         Me.tbxVerkaufteMenge.EvrovanProzentAusgabeAktivieren = False
@@ -518,7 +518,7 @@ Partial Class LagerMain
         Me.tbxLagerFachNr.EvrovanDataBoundProzentBox = False
         Me.tbxLagerFachNr.EvrovanFormatEnabled = False
         Me.tbxLagerFachNr.EvrovanFormatString = "#,##0.000"
-        Me.tbxLagerFachNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AsDouble
+        Me.tbxLagerFachNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxLagerFachNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxLagerFachNr.EvrovanOnFocusTextSelected = False
         Me.tbxLagerFachNr.EvrovanProzentAusgabeAktivieren = False
@@ -541,7 +541,7 @@ Partial Class LagerMain
         Me.tbxKurztext.EvrovanDataBoundProzentBox = False
         Me.tbxKurztext.EvrovanFormatEnabled = False
         Me.tbxKurztext.EvrovanFormatString = "#,##0.00"
-        Me.tbxKurztext.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AsDouble
+        Me.tbxKurztext.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxKurztext.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxKurztext.EvrovanOnFocusTextSelected = False
         Me.tbxKurztext.EvrovanProzentAusgabeAktivieren = False
@@ -583,7 +583,7 @@ Partial Class LagerMain
         Me.btnDispoHilfeEinblenden.Location = New System.Drawing.Point(312, 145)
         Me.btnDispoHilfeEinblenden.Name = "btnDispoHilfeEinblenden"
         Me.btnDispoHilfeEinblenden.Size = New System.Drawing.Size(26, 24)
-        Me.btnDispoHilfeEinblenden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnDispoHilfeEinblenden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnDispoHilfeEinblenden.EvrovanClickOnEnter = False
         Me.btnDispoHilfeEinblenden.EvrovanImageKey = "Hilfe"
         Me.btnDispoHilfeEinblenden.TabIndex = 116
@@ -602,7 +602,7 @@ Partial Class LagerMain
         Me.tbxBestellNr.EvrovanDataBoundProzentBox = False
         Me.tbxBestellNr.EvrovanFormatEnabled = True
         Me.tbxBestellNr.EvrovanFormatString = "#,##0.000"
-        Me.tbxBestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AsDouble
+        Me.tbxBestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxBestellNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxBestellNr.EvrovanOnFocusTextSelected = False
         Me.tbxBestellNr.EvrovanProzentAusgabeAktivieren = False
@@ -623,7 +623,7 @@ Partial Class LagerMain
         Me.tbxHKZ.EvrovanDataBoundProzentBox = False
         Me.tbxHKZ.EvrovanFormatEnabled = True
         Me.tbxHKZ.EvrovanFormatString = "#,##0.000"
-        Me.tbxHKZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AsDouble
+        Me.tbxHKZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxHKZ.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxHKZ.EvrovanOnFocusTextSelected = False
         Me.tbxHKZ.EvrovanProzentAusgabeAktivieren = False
@@ -644,7 +644,7 @@ Partial Class LagerMain
         Me.tbxArtikelIdent.EvrovanDataBoundProzentBox = False
         Me.tbxArtikelIdent.EvrovanFormatEnabled = True
         Me.tbxArtikelIdent.EvrovanFormatString = "#,##0.000"
-        Me.tbxArtikelIdent.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AsDouble
+        Me.tbxArtikelIdent.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxArtikelIdent.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxArtikelIdent.EvrovanOnFocusTextSelected = False
         Me.tbxArtikelIdent.EvrovanProzentAusgabeAktivieren = False
@@ -665,7 +665,7 @@ Partial Class LagerMain
         Me.tbxLagerArtikelIdent.EvrovanDataBoundProzentBox = False
         Me.tbxLagerArtikelIdent.EvrovanFormatEnabled = True
         Me.tbxLagerArtikelIdent.EvrovanFormatString = "#,##0.000"
-        Me.tbxLagerArtikelIdent.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AsDouble
+        Me.tbxLagerArtikelIdent.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxLagerArtikelIdent.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxLagerArtikelIdent.EvrovanOnFocusTextSelected = False
         Me.tbxLagerArtikelIdent.EvrovanProzentAusgabeAktivieren = False
@@ -686,7 +686,7 @@ Partial Class LagerMain
         Me.tbxLagerNummer.EvrovanDataBoundProzentBox = False
         Me.tbxLagerNummer.EvrovanFormatEnabled = True
         Me.tbxLagerNummer.EvrovanFormatString = "#,##0.000"
-        Me.tbxLagerNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AsDouble
+        Me.tbxLagerNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxLagerNummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxLagerNummer.EvrovanOnFocusTextSelected = False
         Me.tbxLagerNummer.EvrovanProzentAusgabeAktivieren = False
@@ -706,7 +706,7 @@ Partial Class LagerMain
         Me.tbxLieferungAm.EvrovanDataBoundProzentBox = False
         Me.tbxLieferungAm.EvrovanFormatEnabled = True
         Me.tbxLieferungAm.EvrovanFormatString = ""
-        Me.tbxLieferungAm.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AsDatum
+        Me.tbxLieferungAm.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DateValue
         Me.tbxLieferungAm.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxLieferungAm.EvrovanOnFocusTextSelected = False
         Me.tbxLieferungAm.EvrovanProzentAusgabeAktivieren = False
@@ -743,7 +743,7 @@ Partial Class LagerMain
         Me.tbxDisponibleMenge.EvrovanDataBoundProzentBox = False
         Me.tbxDisponibleMenge.EvrovanFormatEnabled = True
         Me.tbxDisponibleMenge.EvrovanFormatString = "#,##0.000"
-        Me.tbxDisponibleMenge.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AsDouble
+        Me.tbxDisponibleMenge.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxDisponibleMenge.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxDisponibleMenge.EvrovanOnFocusTextSelected = False
         Me.tbxDisponibleMenge.EvrovanProzentAusgabeAktivieren = False
@@ -762,7 +762,7 @@ Partial Class LagerMain
         Me.tbxBestellteMenge.EvrovanDataBoundProzentBox = False
         Me.tbxBestellteMenge.EvrovanFormatEnabled = True
         Me.tbxBestellteMenge.EvrovanFormatString = "#,##0.000"
-        Me.tbxBestellteMenge.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AsDouble
+        Me.tbxBestellteMenge.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxBestellteMenge.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxBestellteMenge.EvrovanOnFocusTextSelected = False
         Me.tbxBestellteMenge.EvrovanProzentAusgabeAktivieren = False
@@ -790,7 +790,7 @@ Partial Class LagerMain
         Me.tbxVerplanteMenge.EvrovanDataBoundProzentBox = False
         Me.tbxVerplanteMenge.EvrovanFormatEnabled = True
         Me.tbxVerplanteMenge.EvrovanFormatString = "#,##0.000"
-        Me.tbxVerplanteMenge.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AsDouble
+        Me.tbxVerplanteMenge.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxVerplanteMenge.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxVerplanteMenge.EvrovanOnFocusTextSelected = False
         Me.tbxVerplanteMenge.EvrovanProzentAusgabeAktivieren = False
@@ -862,7 +862,7 @@ Partial Class LagerMain
         Me.tbxLagerDispoInfo.EvrovanDataBoundProzentBox = False
         Me.tbxLagerDispoInfo.EvrovanFormatEnabled = False
         Me.tbxLagerDispoInfo.EvrovanFormatString = "#,##0.00"
-        Me.tbxLagerDispoInfo.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AsDouble
+        Me.tbxLagerDispoInfo.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxLagerDispoInfo.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxLagerDispoInfo.EvrovanOnFocusTextSelected = False
         Me.tbxLagerDispoInfo.EvrovanProzentAusgabeAktivieren = False
@@ -929,7 +929,7 @@ Partial Class LagerMain
         Me.tbxLetzterEkZu.EvrovanDataBoundProzentBox = False
         Me.tbxLetzterEkZu.EvrovanFormatEnabled = True
         Me.tbxLetzterEkZu.EvrovanFormatString = "#,##0.00"
-        Me.tbxLetzterEkZu.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AsDouble
+        Me.tbxLetzterEkZu.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxLetzterEkZu.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxLetzterEkZu.EvrovanOnFocusTextSelected = False
         Me.tbxLetzterEkZu.EvrovanProzentAusgabeAktivieren = False
@@ -957,7 +957,7 @@ Partial Class LagerMain
         Me.tbxLetzterEkAm.EvrovanDataBoundProzentBox = False
         Me.tbxLetzterEkAm.EvrovanFormatEnabled = False
         Me.tbxLetzterEkAm.EvrovanFormatString = ""
-        Me.tbxLetzterEkAm.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AsDatum
+        Me.tbxLetzterEkAm.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DateValue
         Me.tbxLetzterEkAm.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxLetzterEkAm.EvrovanOnFocusTextSelected = False
         Me.tbxLetzterEkAm.EvrovanProzentAusgabeAktivieren = False
@@ -985,7 +985,7 @@ Partial Class LagerMain
         Me.tbxDurchEK.EvrovanDataBoundProzentBox = False
         Me.tbxDurchEK.EvrovanFormatEnabled = True
         Me.tbxDurchEK.EvrovanFormatString = "#,##0.00"
-        Me.tbxDurchEK.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.AsDouble
+        Me.tbxDurchEK.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxDurchEK.EvrovanOnFocusCursorOnTextEnd = False
         InitializeComponentPart2()
         InitializeComponentPart3()

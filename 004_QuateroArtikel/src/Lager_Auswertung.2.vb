@@ -72,8 +72,8 @@ Partial Public Class Lager_Auswertung
         Controls.Lager_ListenDruckSortierungSetzen(SortierenNach)
         ' The data and local paths are set before the default template is selected and before
         ' VorlageSetzen runs.
-        FormVorlage.evrovanDatenpfad = ProgPfad.DatenPfad
-        FormVorlage.evrovanLokalerPfad = ProgPfad.LokalerPfad
+        FormVorlage.evrovanDatenpfad = App.ProgPfad.DatenPfad
+        FormVorlage.evrovanLokalerPfad = App.ProgPfad.LokalerPfad
         ' If no global default template is set, this falls back to 0.
         FormVorlage.SelectedValue = UtilInt.NZ(globalVorgaben.Artikel_FormularVorlage, 0)
 

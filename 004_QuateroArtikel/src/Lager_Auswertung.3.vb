@@ -57,10 +57,10 @@ Partial Public Class Lager_Auswertung
             exFeldFormat = New Basis.ExcelConFeldFormat("Bestellnr")
             exFeldFormatColl.Add(exFeldFormat)
 
-            exFeldFormat = New Basis.ExcelConFeldFormat("EK_Preis", "#,##0.00", UtilDatentyp.Decimaltyp)
+            exFeldFormat = New Basis.ExcelConFeldFormat("EK_Preis", "#,##0.00", UtilDatentyp.TypDecimal)
             exFeldFormatColl.Add(exFeldFormat)
 
-            exFeldFormat = New Basis.ExcelConFeldFormat("LagerBestand", "", UtilDatentyp.Decimaltyp)
+            exFeldFormat = New Basis.ExcelConFeldFormat("LagerBestand", "", UtilDatentyp.TypDecimal)
             exFeldFormatColl.Add(exFeldFormat)
 
             exFeldFormat = New Basis.ExcelConFeldFormat("Text1")
@@ -82,19 +82,19 @@ Partial Public Class Lager_Auswertung
             exFeldFormat = New Basis.ExcelConFeldFormat("Matchcode")
             exFeldFormatColl.Add(exFeldFormat)
 
-            exFeldFormat = New Basis.ExcelConFeldFormat("Eingangsdatum", "", UtilDatentyp.Datumstyp)
+            exFeldFormat = New Basis.ExcelConFeldFormat("Eingangsdatum", "", UtilDatentyp.TypDate)
             exFeldFormatColl.Add(exFeldFormat)
 
-            exFeldFormat = New Basis.ExcelConFeldFormat("Zugang", "#,##0.00", UtilDatentyp.Decimaltyp)
+            exFeldFormat = New Basis.ExcelConFeldFormat("Zugang", "#,##0.00", UtilDatentyp.TypDecimal)
             exFeldFormatColl.Add(exFeldFormat)
 
-            exFeldFormat = New Basis.ExcelConFeldFormat("Abgang", "#,##0.00", UtilDatentyp.Decimaltyp)
+            exFeldFormat = New Basis.ExcelConFeldFormat("Abgang", "#,##0.00", UtilDatentyp.TypDecimal)
             exFeldFormatColl.Add(exFeldFormat)
 
-            exFeldFormat = New Basis.ExcelConFeldFormat("GesamtZugang", "#,##0.00", UtilDatentyp.Decimaltyp)
+            exFeldFormat = New Basis.ExcelConFeldFormat("GesamtZugang", "#,##0.00", UtilDatentyp.TypDecimal)
             exFeldFormatColl.Add(exFeldFormat)
 
-            exFeldFormat = New Basis.ExcelConFeldFormat("GesamtAbgang", "#,##0.00", UtilDatentyp.Decimaltyp)
+            exFeldFormat = New Basis.ExcelConFeldFormat("GesamtAbgang", "#,##0.00", UtilDatentyp.TypDecimal)
             exFeldFormatColl.Add(exFeldFormat)
 
             exFeldFormat = New Basis.ExcelConFeldFormat("Kommission")
@@ -109,7 +109,7 @@ Partial Public Class Lager_Auswertung
             exFeldFormat = New Basis.ExcelConFeldFormat("Retoure")
             exFeldFormatColl.Add(exFeldFormat)
 
-            exFeldFormat = New Basis.ExcelConFeldFormat("Retoure_Kosten", "#,##0.00", UtilDatentyp.Decimaltyp)
+            exFeldFormat = New Basis.ExcelConFeldFormat("Retoure_Kosten", "#,##0.00", UtilDatentyp.TypDecimal)
             exFeldFormatColl.Add(exFeldFormat)
 
             xls.FeldFormatColl = exFeldFormatColl
@@ -117,7 +117,7 @@ Partial Public Class Lager_Auswertung
 
 
             'dataTable das die Grids ausgeben sollen
-            xls.InvisibleColsColl = grdDruckDaten.GetInVisibleColumnNames
+            xls.InvisibleColsColl = grdDruckDaten.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.DataPropertyName)
 
 
             ' The third argument is True only when the Reihenfolge group returns 2. This is
@@ -163,13 +163,13 @@ Partial Public Class Lager_Auswertung
                 exFeldFormat = New Basis.ExcelConFeldFormat("Bestellnr")
                 exFeldFormatColl.Add(exFeldFormat)
 
-                exFeldFormat = New Basis.ExcelConFeldFormat("EK", "#,##0.00", UtilDatentyp.Decimaltyp)
+                exFeldFormat = New Basis.ExcelConFeldFormat("EK", "#,##0.00", UtilDatentyp.TypDecimal)
                 exFeldFormatColl.Add(exFeldFormat)
 
-                exFeldFormat = New Basis.ExcelConFeldFormat("LagerBestand", "", UtilDatentyp.Decimaltyp)
+                exFeldFormat = New Basis.ExcelConFeldFormat("LagerBestand", "", UtilDatentyp.TypDecimal)
                 exFeldFormatColl.Add(exFeldFormat)
 
-                exFeldFormat = New Basis.ExcelConFeldFormat("VK", "#,##0.00", UtilDatentyp.Decimaltyp)
+                exFeldFormat = New Basis.ExcelConFeldFormat("VK", "#,##0.00", UtilDatentyp.TypDecimal)
                 exFeldFormatColl.Add(exFeldFormat)
 
                 exFeldFormat = New Basis.ExcelConFeldFormat("Text1")
@@ -200,7 +200,7 @@ Partial Public Class Lager_Auswertung
 
 
                 'dataTable das die Grids ausgeben sollen
-                xls.InvisibleColsColl = grdDruckDaten.GetInVisibleColumnNames
+                xls.InvisibleColsColl = grdDruckDaten.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.DataPropertyName)
 
 
                 xls.Export(DirectCast(grdDruckDaten.DataSource, DataTable))
@@ -219,7 +219,7 @@ Partial Public Class Lager_Auswertung
         ' DefaultButton2 makes "Nicht setzen" the default, so pressing Enter does not reset the
         ' counters. The UPDATE below only touches the chosen Lagernummer range, not every stock
         ' article.
-        If EvrovanMsgBox.Show("Den Verkauftzähler bei allen Lagerartikeln auf 0 setzen", EvrovanMsgBoxStyle.DefaultButton2 + EvrovanMsgBoxStyle.YesNo, "Auf Null setzen", "Nicht setzen", "Zähler zurücksetzen") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Den Verkauftzähler bei allen Lagerartikeln auf 0 setzen", EvrovanMsgBoxStyle.DefaultButtonNo + EvrovanMsgBoxStyle.ButtonYesNo, "Auf Null setzen", "Nicht setzen", "Zähler zurücksetzen") = EvrovanMsgBoxResult.EvrovanYes Then
             Dim vonLager As Long
             Dim bisLager As Long
             ' Both combo values must parse as Long, or nothing is updated and no message appears.

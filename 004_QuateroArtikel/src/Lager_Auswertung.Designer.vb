@@ -296,7 +296,7 @@ Partial Class Lager_Auswertung
         Me.tbxBestand.EvrovanDataBoundProzentBox = False
         Me.tbxBestand.EvrovanFormatEnabled = False
         Me.tbxBestand.EvrovanFormatString = "#,##0.000"
-        Me.tbxBestand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl3Dec
+        Me.tbxBestand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxBestand.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxBestand.EvrovanOnFocusTextSelected = True
         Me.tbxBestand.EvrovanProzentAusgabeAktivieren = False
@@ -436,7 +436,7 @@ Partial Class Lager_Auswertung
         Me.tbx_VonBestellNr.EvrovanDataBoundProzentBox = False
         Me.tbx_VonBestellNr.EvrovanFormatEnabled = False
         Me.tbx_VonBestellNr.EvrovanFormatString = "#,##0.000"
-        Me.tbx_VonBestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl3Dec
+        Me.tbx_VonBestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbx_VonBestellNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbx_VonBestellNr.EvrovanOnFocusTextSelected = False
         Me.tbx_VonBestellNr.EvrovanProzentAusgabeAktivieren = False
@@ -507,7 +507,7 @@ Partial Class Lager_Auswertung
         Me.tbx_VonMatchcode.EvrovanDataBoundProzentBox = False
         Me.tbx_VonMatchcode.EvrovanFormatEnabled = False
         Me.tbx_VonMatchcode.EvrovanFormatString = "#,##0.000"
-        Me.tbx_VonMatchcode.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl3Dec
+        Me.tbx_VonMatchcode.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbx_VonMatchcode.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbx_VonMatchcode.EvrovanOnFocusTextSelected = False
         Me.tbx_VonMatchcode.EvrovanProzentAusgabeAktivieren = False
@@ -536,7 +536,7 @@ Partial Class Lager_Auswertung
         Me.tbx_BisMatchcode.EvrovanDataBoundProzentBox = False
         Me.tbx_BisMatchcode.EvrovanFormatEnabled = False
         Me.tbx_BisMatchcode.EvrovanFormatString = "#,##0.000"
-        Me.tbx_BisMatchcode.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl3Dec
+        Me.tbx_BisMatchcode.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbx_BisMatchcode.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbx_BisMatchcode.EvrovanOnFocusTextSelected = False
         Me.tbx_BisMatchcode.EvrovanProzentAusgabeAktivieren = False
@@ -580,7 +580,7 @@ Partial Class Lager_Auswertung
         Me.tbx_VonArtikelNr.EvrovanDataBoundProzentBox = False
         Me.tbx_VonArtikelNr.EvrovanFormatEnabled = False
         Me.tbx_VonArtikelNr.EvrovanFormatString = "#,##0.000"
-        Me.tbx_VonArtikelNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl3Dec
+        Me.tbx_VonArtikelNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbx_VonArtikelNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbx_VonArtikelNr.EvrovanOnFocusTextSelected = False
         Me.tbx_VonArtikelNr.EvrovanProzentAusgabeAktivieren = False
@@ -609,7 +609,7 @@ Partial Class Lager_Auswertung
         Me.tbx_BisArtikelNr.EvrovanDataBoundProzentBox = False
         Me.tbx_BisArtikelNr.EvrovanFormatEnabled = False
         Me.tbx_BisArtikelNr.EvrovanFormatString = "#,##0.000"
-        Me.tbx_BisArtikelNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl3Dec
+        Me.tbx_BisArtikelNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbx_BisArtikelNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbx_BisArtikelNr.EvrovanOnFocusTextSelected = False
         Me.tbx_BisArtikelNr.EvrovanProzentAusgabeAktivieren = False
@@ -709,7 +709,7 @@ Partial Class Lager_Auswertung
         Me.tbx_BisBestellNr.EvrovanDataBoundProzentBox = False
         Me.tbx_BisBestellNr.EvrovanFormatEnabled = False
         Me.tbx_BisBestellNr.EvrovanFormatString = "#,##0.000"
-        Me.tbx_BisBestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl3Dec
+        Me.tbx_BisBestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbx_BisBestellNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbx_BisBestellNr.EvrovanOnFocusTextSelected = False
         Me.tbx_BisBestellNr.EvrovanProzentAusgabeAktivieren = False
@@ -837,7 +837,7 @@ Partial Class Lager_Auswertung
         Me.tbx_Buchungsdatum.EvrovanDataBoundProzentBox = False
         Me.tbx_Buchungsdatum.EvrovanFormatEnabled = False
         Me.tbx_Buchungsdatum.EvrovanFormatString = "#,##0.000"
-        Me.tbx_Buchungsdatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DatumBasisDatum
+        Me.tbx_Buchungsdatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DateValue
         Me.tbx_Buchungsdatum.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbx_Buchungsdatum.EvrovanOnFocusTextSelected = False
         Me.tbx_Buchungsdatum.EvrovanProzentAusgabeAktivieren = False
@@ -962,7 +962,7 @@ Partial Class Lager_Auswertung
         Me.btnDrucken.Location = New System.Drawing.Point(495, 210)
         Me.btnDrucken.Name = "btnDrucken"
         Me.btnDrucken.Size = New System.Drawing.Size(105, 32)
-        Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Lang
+        Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnDrucken.EvrovanClickOnEnter = False
         Me.btnDrucken.EvrovanImageKey = "Drucken"
         Me.btnDrucken.TabIndex = 300
@@ -978,7 +978,7 @@ Partial Class Lager_Auswertung
         Me.btnVorschau.Location = New System.Drawing.Point(360, 210)
         Me.btnVorschau.Name = "btnVorschau"
         Me.btnVorschau.Size = New System.Drawing.Size(105, 32)
-        Me.btnVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Lang
+        Me.btnVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnVorschau.EvrovanClickOnEnter = False
         Me.btnVorschau.EvrovanImageKey = "Vorschau"
         Me.btnVorschau.TabIndex = 290
@@ -1106,7 +1106,7 @@ Partial Class Lager_Auswertung
         Me.btnBestandErfassen.Location = New System.Drawing.Point(54, 71)
         Me.btnBestandErfassen.Name = "btnBestandErfassen"
         Me.btnBestandErfassen.Size = New System.Drawing.Size(105, 32)
-        Me.btnBestandErfassen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Lang
+        Me.btnBestandErfassen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnBestandErfassen.EvrovanClickOnEnter = False
         Me.btnBestandErfassen.EvrovanImageKey = Nothing
         Me.btnBestandErfassen.TabIndex = 390
@@ -1122,7 +1122,7 @@ Partial Class Lager_Auswertung
         Me.btn_Inventur_Drucken.Location = New System.Drawing.Point(224, 193)
         Me.btn_Inventur_Drucken.Name = "btn_Inventur_Drucken"
         Me.btn_Inventur_Drucken.Size = New System.Drawing.Size(105, 32)
-        Me.btn_Inventur_Drucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Lang
+        Me.btn_Inventur_Drucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btn_Inventur_Drucken.EvrovanClickOnEnter = False
         Me.btn_Inventur_Drucken.EvrovanImageKey = "Drucken"
         Me.btn_Inventur_Drucken.TabIndex = 370
@@ -1138,7 +1138,7 @@ Partial Class Lager_Auswertung
         Me.btn_Inventur_Vorschau.Location = New System.Drawing.Point(39, 193)
         Me.btn_Inventur_Vorschau.Name = "btn_Inventur_Vorschau"
         Me.btn_Inventur_Vorschau.Size = New System.Drawing.Size(105, 32)
-        Me.btn_Inventur_Vorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Lang
+        Me.btn_Inventur_Vorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btn_Inventur_Vorschau.EvrovanClickOnEnter = False
         Me.btn_Inventur_Vorschau.EvrovanImageKey = "Vorschau"
         Me.btn_Inventur_Vorschau.TabIndex = 360
@@ -1252,7 +1252,7 @@ Partial Class Lager_Auswertung
         Me.EvrovanButton4.Location = New System.Drawing.Point(233, 44)
         Me.EvrovanButton4.Name = "EvrovanButton4"
         Me.EvrovanButton4.Size = New System.Drawing.Size(169, 32)
-        Me.EvrovanButton4.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.EvrovanButton4.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.EvrovanButton4.EvrovanClickOnEnter = False
         Me.EvrovanButton4.EvrovanImageKey = Nothing
         Me.EvrovanButton4.TabIndex = 391
@@ -1304,7 +1304,7 @@ Partial Class Lager_Auswertung
         Me.btnExcel.Location = New System.Drawing.Point(623, 300)
         Me.btnExcel.Name = "btnExcel"
         Me.btnExcel.Size = New System.Drawing.Size(105, 32)
-        Me.btnExcel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Lang
+        Me.btnExcel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnExcel.EvrovanClickOnEnter = False
         Me.btnExcel.EvrovanImageKey = "Excel"
         Me.btnExcel.TabIndex = 21
@@ -1331,7 +1331,7 @@ Partial Class Lager_Auswertung
         Me.grdDruckDaten.EvrovanDGVColsNotInvisible = Nothing
         Me.grdDruckDaten.EvrovanDGVEditColumns = Nothing
         Me.grdDruckDaten.EvrovanDGVRegistryKey = ""
-        Me.grdDruckDaten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Alle
+        Me.grdDruckDaten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdDruckDaten.EvrovanDGVStyle = True
         Me.grdDruckDaten.TabIndex = 0
         '

@@ -59,12 +59,12 @@ Partial Class Lager_Vorgaben
         Me.cbxHauptLager.Name = "cbxHauptLager"
         Me.cbxHauptLager.Size = New System.Drawing.Size(121, 21)
         Me.cbxHauptLager.TabIndex = 0
-        Me.cbxHauptLager.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Identifier
+        Me.cbxHauptLager.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cbxHauptLager.VorgabeDefaultValue = "1"
         Me.cbxHauptLager.VorgabeInfoText = "Wählen Sie hier Ihr Hauptlager"
         Me.cbxHauptLager.VorgabeKey = "Hauptlager"
         Me.cbxHauptLager.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.CurrentUser
-        Me.cbxHauptLager.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Textbox
+        Me.cbxHauptLager.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanLabel1
         '
@@ -88,7 +88,7 @@ Partial Class Lager_Vorgaben
         Me.tbxMaxAbweichung.VorgabeInfoText = Nothing
         Me.tbxMaxAbweichung.VorgabeKey = "Lager_MaxBuchungsAbweichung"
         Me.tbxMaxAbweichung.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.CurrentUser
-        Me.tbxMaxAbweichung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Textbox
+        Me.tbxMaxAbweichung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanLabel2
         '
@@ -115,7 +115,7 @@ Partial Class Lager_Vorgaben
             "ebucht"
         Me.chkBeiRefArtBuchen.VorgabeKey = "Artikel_LagerEigenenHändlerBuchen"
         Me.chkBeiRefArtBuchen.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.CurrentUser
-        Me.chkBeiRefArtBuchen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Textbox
+        Me.chkBeiRefArtBuchen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkDurchEkInStamm
         '
@@ -131,7 +131,7 @@ Partial Class Lager_Vorgaben
             "n werden"
         Me.chkDurchEkInStamm.VorgabeKey = "Lager_DurchEKInArtikelStamm"
         Me.chkDurchEkInStamm.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.CurrentUser
-        Me.chkDurchEkInStamm.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Textbox
+        Me.chkDurchEkInStamm.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkVerplantMengeBeiRef
         '
@@ -148,7 +148,7 @@ Partial Class Lager_Vorgaben
         Me.chkVerplantMengeBeiRef.VorgabeInfoText = "Die Berechnung der Verplant-Menge bezieht alle referenzierten Artikel ein"
         Me.chkVerplantMengeBeiRef.VorgabeKey = "Lager_VerplantMitRefrenzMengen"
         Me.chkVerplantMengeBeiRef.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.CurrentUser
-        Me.chkVerplantMengeBeiRef.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Textbox
+        Me.chkVerplantMengeBeiRef.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkBestelltMengeBeiRef
         '
@@ -165,7 +165,7 @@ Partial Class Lager_Vorgaben
         Me.chkBestelltMengeBeiRef.VorgabeInfoText = "Die Berechnung der Bestellt-Menge bezieht alle referenzierten Artikel ein"
         Me.chkBestelltMengeBeiRef.VorgabeKey = "Lager_BestelltMitRefrenzMengen"
         Me.chkBestelltMengeBeiRef.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.CurrentUser
-        Me.chkBestelltMengeBeiRef.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Textbox
+        Me.chkBestelltMengeBeiRef.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanGroupBox1
         '
@@ -203,7 +203,7 @@ Partial Class Lager_Vorgaben
             "angezeigt"
         Me.VorgabeCheckBox4.VorgabeKey = "VerplantFuerProjekt_MitReferenzen"
         Me.VorgabeCheckBox4.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.CurrentUser
-        Me.VorgabeCheckBox4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Textbox
+        Me.VorgabeCheckBox4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'VorgabeCheckBox3
         '
@@ -219,7 +219,7 @@ Partial Class Lager_Vorgaben
             "Lagerbuchung aktualisiert"
         Me.VorgabeCheckBox3.VorgabeKey = "VerplanteArtikelAusbuchen"
         Me.VorgabeCheckBox3.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.CurrentUser
-        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Textbox
+        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'VorgabeCheckBox2
         '
@@ -234,7 +234,7 @@ Partial Class Lager_Vorgaben
         Me.VorgabeCheckBox2.VorgabeInfoText = "Der gesamte Lagerwert eines Lagers wird errechnet und angezeigt"
         Me.VorgabeCheckBox2.VorgabeKey = "Lager_WertErmittelnFürAnzeige"
         Me.VorgabeCheckBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.LocalMachine
-        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Drucker
+        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'EvrovanGroupBox2
         '
@@ -271,7 +271,7 @@ Partial Class Lager_Vorgaben
         Me.tbxInvDatum.VorgabeInfoText = "Wann wurde die letzte Invetur durchgeführt."
         Me.tbxInvDatum.VorgabeKey = "InventurDatum"
         Me.tbxInvDatum.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.CurrentUser
-        Me.tbxInvDatum.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Textbox
+        Me.tbxInvDatum.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'VorgabeCheckBox1
         '
@@ -286,7 +286,7 @@ Partial Class Lager_Vorgaben
         Me.VorgabeCheckBox1.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox1.VorgabeKey = "Artikel_Inventur"
         Me.VorgabeCheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.CurrentUser
-        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Textbox
+        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanRadioButton1
         '
@@ -357,7 +357,7 @@ Partial Class Lager_Vorgaben
         Me.grpBuchungsprtokoll.VorgabeKey = "Buchungsprotokoll"
         Me.grpBuchungsprtokoll.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.CurrentUser
         Me.grpBuchungsprtokoll.VorgabeSelectedValue = -1
-        Me.grpBuchungsprtokoll.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Textbox
+        Me.grpBuchungsprtokoll.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'grdLagerstamm
         '
@@ -371,7 +371,7 @@ Partial Class Lager_Vorgaben
         Me.grdLagerstamm.EvrovanDGVColsNotInvisible = Nothing
         Me.grdLagerstamm.EvrovanDGVEditColumns = Nothing
         Me.grdLagerstamm.EvrovanDGVRegistryKey = ""
-        Me.grdLagerstamm.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdLagerstamm.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdLagerstamm.TabIndex = 15
         '
         'Nummer
@@ -395,7 +395,7 @@ Partial Class Lager_Vorgaben
         Me.btnLagerDazu.Location = New System.Drawing.Point(35, 579)
         Me.btnLagerDazu.Name = "btnLagerDazu"
         Me.btnLagerDazu.Size = New System.Drawing.Size(26, 24)
-        Me.btnLagerDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnLagerDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnLagerDazu.EvrovanClickOnEnter = False
         Me.btnLagerDazu.EvrovanImageKey = "Plus"
         Me.btnLagerDazu.TabIndex = 33
@@ -414,7 +414,7 @@ Partial Class Lager_Vorgaben
         Me.VorgabeCheckBox5.VorgabeInfoText = "Ist diese Option gesetzt, warnt Sie das System bei einer Buchung ins Negative"
         Me.VorgabeCheckBox5.VorgabeKey = "LagerBeiMinusMelden"
         Me.VorgabeCheckBox5.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.CurrentUser
-        Me.VorgabeCheckBox5.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Textbox
+        Me.VorgabeCheckBox5.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Lager_Vorgaben
         '

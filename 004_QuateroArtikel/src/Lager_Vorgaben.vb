@@ -67,7 +67,7 @@ Public Class Lager_Vorgaben
     Private Sub tbxInvDatum_TextWurdeGeaendert(sender As Object, e As EventArgs) Handles tbxInvDatum.TextWurdeGeaendert
         ' Only warns and refocuses; the entered text stays as typed.
         If IsDate(tbxInvDatum.Text) = False Then
-            EvrovanMsgBox.Show("Bitte geben Sie ein gültiges Datum ein", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Bitte geben Sie ein gültiges Datum ein", EvrovanMsgBoxStyle.ButtonOKOnly)
             tbxInvDatum.Focus()
         End If
     End Sub

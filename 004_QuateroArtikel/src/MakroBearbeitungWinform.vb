@@ -88,7 +88,7 @@ Public Class MakroBearbeitungWinform
 
                 Artikel_GlobalVar.SqlConnector.RunSql(sSQL)
             Else
-                EvrovanMsgBox.Show("Anfang erreicht", EvrovanMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("Anfang erreicht", EvrovanMsgBoxStyle.ButtonOKOnly)
             End If
         ElseIf Richtung = "Runter" Then
 
@@ -117,7 +117,7 @@ Public Class MakroBearbeitungWinform
 
                 Artikel_GlobalVar.SqlConnector.RunSql(sSQL)
             Else
-                EvrovanMsgBox.Show("Ende erreicht", EvrovanMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("Ende erreicht", EvrovanMsgBoxStyle.ButtonOKOnly)
 
             End If
         ElseIf Richtung = "Lücke" Then
@@ -207,7 +207,7 @@ Public Class MakroBearbeitungWinform
 
             bReturn = True
         Else
-            EvrovanMsgBox.Show("Es existiert bereits ein Makro mit dieser Nummer", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Es existiert bereits ein Makro mit dieser Nummer", EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
 
         Return bReturn
@@ -249,7 +249,7 @@ Public Class MakroBearbeitungWinform
         article.HKZ = Hkz
         article.BestellNr = BestellNr
 
-        article.DatenSourceFürOpenFestlegen = Sätze.DatenSourceBeimLesen.DatensourceIstRequery
+        article.DatenSourceFürOpenFestlegen = Sätze.DatenSourceBeimLesen.Artikel
         ' KZ 60 maps to "LP", 70 to "ZU", and anything else to "AP".
         If (article.OpenTabelleForBestellNummerSuche("=") > 0) Then
 
@@ -328,7 +328,7 @@ Public Class MakroBearbeitungWinform
             If lAnzahl = 1 Then
                 If EvrovanMsgBox.Show _
                     ("Achtung - Sie beabsichtigen den letzten Artikel dieses Makro zu löschen - Makro wird komplett gelöscht", _
-                     EvrovanMsgBoxStyle.YesNo, "komplett löschen", "Abbrechen", "MakroElemente", "löschen", "Makro komplett löschen") = EvrovanMsgBoxResult.Yes Then
+                     EvrovanMsgBoxStyle.ButtonYesNo, "komplett löschen", "Abbrechen", "MakroElemente", "löschen", "Makro komplett löschen") = EvrovanMsgBoxResult.EvrovanYes Then
                     ' This removes every ArtikelMakros row of the macro, not just the selected
                     ' line.
                     Artikel_GlobalVar.SqlConnector.RunSql("DELETE FROM ArtikelMakros WHERE HKZ='" & SqlText(MakroHkz) & "' AND MakroNummer='" & SqlText(MakroNummer) & "'")
@@ -336,7 +336,7 @@ Public Class MakroBearbeitungWinform
                 End If
             Else
                 If EvrovanMsgBox.Show _
-                    ("Möchten Sie den ausgewählten Artikel aus der Makro löschen", EvrovanMsgBoxStyle.YesNo, "löschen", "nicht löschen", "Artikel") = EvrovanMsgBoxResult.Yes Then
+                    ("Möchten Sie den ausgewählten Artikel aus der Makro löschen", EvrovanMsgBoxStyle.ButtonYesNo, "löschen", "nicht löschen", "Artikel") = EvrovanMsgBoxResult.EvrovanYes Then
 
                     Artikel_GlobalVar.SqlConnector.RunSql("DELETE FROM ArtikelMakros WHERE HKZ='" & SqlText(MakroHkz) & "' AND MakroNummer='" & SqlText(MakroNummer) & "' AND ZeilenNummer=" & ZeilenNummer)
                     ' The remaining lines are not renumbered, so a gap stays where the line
@@ -355,7 +355,7 @@ Public Class MakroBearbeitungWinform
             (Artikel_GlobalVar.SqlConnector.DLookUp("BestellNummer", "Artikel_Bilder", "HKZ='" & SqlText(MakroHkz) & "' AND Bestellnummer='" & SqlText(MakroNummer) & "'")) = False Then
 
             If EvrovanMsgBox.Show _
-                ("Möchten Sie das Bild aus dem Makro entfernen", EvrovanMsgBoxStyle.YesNo, "Bild entfernen", "Abbrechen", "Makro", "BildLöschen", "Bild entfernen") = EvrovanMsgBoxResult.Yes Then
+                ("Möchten Sie das Bild aus dem Makro entfernen", EvrovanMsgBoxStyle.ButtonYesNo, "Bild entfernen", "Abbrechen", "Makro", "BildLöschen", "Bild entfernen") = EvrovanMsgBoxResult.EvrovanYes Then
 
                 Artikel_GlobalVar.SqlConnector.RunSql("DELETE FROM Artikel_Bilder WHERE HKZ='" & SqlText(MakroHkz) & "' AND BestellNummer='" & SqlText(MakroNummer) & "'")
             End If

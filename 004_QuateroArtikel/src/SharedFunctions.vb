@@ -8,7 +8,7 @@ Public Class SharedFunctions
 
     Public Shared Sub ArtikelLöschen_Waregruppen_NichtÜbernehmen(ByVal HKZ As String)
 Try
-    EvrovanMsgBox.Show("Die nicht mehr benötigten Artikel werden gelöscht, die Artikelsuche wird neu aufgebaut und die Datenbank komprimierte - dieser Vorgang kann längere Zeit benötigen", EvrovanMsgBoxStyle.OkOnly)
+    EvrovanMsgBox.Show("Die nicht mehr benötigten Artikel werden gelöscht, die Artikelsuche wird neu aufgebaut und die Datenbank komprimierte - dieser Vorgang kann längere Zeit benötigen", EvrovanMsgBoxStyle.ButtonOKOnly)
     Dim Cmd As New SqlClient.SqlCommand
     Cmd.Connection = SqlConnector.GetSqlCon
     Cmd.CommandType = CommandType.StoredProcedure

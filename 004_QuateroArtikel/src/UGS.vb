@@ -248,7 +248,7 @@ Public Class UGS
             ' No row exists, so the user is told and a row is still inserted from the file data
             ' alone.
             If m_ErweitertesUGSFormat Then
-                Basis.Forms.EvrovanMsgBox.Show("Der Artikel:" & m_Satz_Erweiter_A.ArtikelNummer & " konnte im Artikelstamm nicht gefunden werden", Basis.Forms.EvrovanMsgBoxStyle.Fehler)
+                Basis.Forms.EvrovanMsgBox.Show("Der Artikel:" & m_Satz_Erweiter_A.ArtikelNummer & " konnte im Artikelstamm nicht gefunden werden", Basis.Forms.EvrovanMsgBoxStyle.PictureCritical)
                 Dim i As New Basis.Datenbank.SqlShortInsert("ArtikelUGS")
                 i.AddFeldWithValue("ProgID", m_ProgID)
                 i.AddFeldWithValue("BestellNr", m_Satz_Erweiter_A.ArtikelNummer)
@@ -272,7 +272,7 @@ Public Class UGS
                 End If
                 i.Execute()
             Else
-                Basis.Forms.EvrovanMsgBox.Show("Der Artikel:" & m_Satz_A.ArtikelNummer & " konnte im Artikelstamm nicht gefunden werden", Basis.Forms.EvrovanMsgBoxStyle.Fehler)
+                Basis.Forms.EvrovanMsgBox.Show("Der Artikel:" & m_Satz_A.ArtikelNummer & " konnte im Artikelstamm nicht gefunden werden", Basis.Forms.EvrovanMsgBoxStyle.PictureCritical)
                 Dim i As New Basis.Datenbank.SqlShortInsert("ArtikelUGS")
                 i.AddFeldWithValue("ProgID", m_ProgID)
                 i.AddFeldWithValue("BestellNr", m_Satz_A.ArtikelNummer)
@@ -451,7 +451,7 @@ Public Class UGS
     End Sub
     Private Sub Init()
         ' ProgID scopes every ArtikelUGS query and insert of this instance.
-        m_ProgID = Artikel_DatenHandling.GetProgId
+        m_ProgID = SharedFunktionen.GetProgId
         ArtikelUGSTabelleFuellen = False
         m_SatzErweitert_V.Frei = ""
         m_SatzErweitert_V.Frei2 = ""

@@ -96,7 +96,7 @@ Partial Class Ugs_Datei_Erzeugen
         Me.tbxUhrzeit.EvrovanDataBoundProzentBox = False
         Me.tbxUhrzeit.EvrovanFormatEnabled = False
         Me.tbxUhrzeit.EvrovanFormatString = "00:00"
-        Me.tbxUhrzeit.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DatumZeit
+        Me.tbxUhrzeit.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DateValue
         Me.tbxUhrzeit.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxUhrzeit.TabIndex = 65
         Me.tbxUhrzeit.Visible = False
@@ -108,7 +108,7 @@ Partial Class Ugs_Datei_Erzeugen
         Me.Quell_Pfad_Suchen.Location = New System.Drawing.Point(484, 15)
         Me.Quell_Pfad_Suchen.Name = "Quell_Pfad_Suchen"
         Me.Quell_Pfad_Suchen.Size = New System.Drawing.Size(26, 24)
-        Me.Quell_Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.Quell_Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.Quell_Pfad_Suchen.EvrovanClickOnEnter = False
         Me.Quell_Pfad_Suchen.EvrovanImageKey = "Suchen"
         Me.Quell_Pfad_Suchen.TabIndex = 64
@@ -137,7 +137,7 @@ Partial Class Ugs_Datei_Erzeugen
         Me.tbxPauschalpreis.EvrovanDataBoundProzentBox = False
         Me.tbxPauschalpreis.EvrovanFormatEnabled = True
         Me.tbxPauschalpreis.EvrovanFormatString = "#,##0.00"
-        Me.tbxPauschalpreis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standard
+        Me.tbxPauschalpreis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxPauschalpreis.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxPauschalpreis.TabIndex = 12
         Me.tbxPauschalpreis.Visible = False
@@ -165,7 +165,7 @@ Partial Class Ugs_Datei_Erzeugen
         Me.tbxLohnminuten.EvrovanDataBoundProzentBox = False
         Me.tbxLohnminuten.EvrovanFormatEnabled = True
         Me.tbxLohnminuten.EvrovanFormatString = "##0.000"
-        Me.tbxLohnminuten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standard
+        Me.tbxLohnminuten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxLohnminuten.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxLohnminuten.TabIndex = 10
         Me.tbxLohnminuten.Visible = False
@@ -211,7 +211,7 @@ Partial Class Ugs_Datei_Erzeugen
         Me.tbxKommentar2.EvrovanDataBoundProzentBox = False
         Me.tbxKommentar2.EvrovanFormatEnabled = False
         Me.tbxKommentar2.EvrovanFormatString = "#,##0.00"
-        Me.tbxKommentar2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standard
+        Me.tbxKommentar2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxKommentar2.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxKommentar2.TabIndex = 6
         Me.tbxKommentar2.Text = "<<Kommentarfeld 2>>"
@@ -238,7 +238,7 @@ Partial Class Ugs_Datei_Erzeugen
         Me.tbxKommentar1.EvrovanDataBoundProzentBox = False
         Me.tbxKommentar1.EvrovanFormatEnabled = False
         Me.tbxKommentar1.EvrovanFormatString = "#,##0.00"
-        Me.tbxKommentar1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standard
+        Me.tbxKommentar1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxKommentar1.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxKommentar1.TabIndex = 4
         Me.tbxKommentar1.Text = "<<z. B. Meine Lagerartikel>>"
@@ -262,7 +262,7 @@ Partial Class Ugs_Datei_Erzeugen
         Me.tbxPfad.EvrovanDataBoundProzentBox = False
         Me.tbxPfad.EvrovanFormatEnabled = False
         Me.tbxPfad.EvrovanFormatString = "#,##0.00"
-        Me.tbxPfad.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standard
+        Me.tbxPfad.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxPfad.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxPfad.TabIndex = 2
         '
@@ -285,7 +285,7 @@ Partial Class Ugs_Datei_Erzeugen
         Me.tbxDateiName.EvrovanDataBoundProzentBox = False
         Me.tbxDateiName.EvrovanFormatEnabled = False
         Me.tbxDateiName.EvrovanFormatString = "#,##0.00"
-        Me.tbxDateiName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standard
+        Me.tbxDateiName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxDateiName.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxDateiName.TabIndex = 0
         '
@@ -297,7 +297,7 @@ Partial Class Ugs_Datei_Erzeugen
         Me.btnUgsErstellen.Location = New System.Drawing.Point(486, 334)
         Me.btnUgsErstellen.Name = "btnUgsErstellen"
         Me.btnUgsErstellen.Size = New System.Drawing.Size(105, 32)
-        Me.btnUgsErstellen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Groß
+        Me.btnUgsErstellen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnUgsErstellen.EvrovanClickOnEnter = False
         Me.btnUgsErstellen.EvrovanImageKey = "Datentransfer"
         Me.btnUgsErstellen.TabIndex = 20
@@ -322,7 +322,7 @@ Partial Class Ugs_Datei_Erzeugen
         Me.tbxAnzahlSätze.EvrovanDataBoundProzentBox = False
         Me.tbxAnzahlSätze.EvrovanFormatEnabled = False
         Me.tbxAnzahlSätze.EvrovanFormatString = "#,##0.00"
-        Me.tbxAnzahlSätze.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standard
+        Me.tbxAnzahlSätze.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxAnzahlSätze.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxAnzahlSätze.TabIndex = 65
         '

@@ -38,7 +38,7 @@ Public Class Ugs_Datei_Erzeugen
     Private Sub Init()
 
         ' Must run before the count below, which filters by this ID.
-        m_ProgID = GetProgId()
+        m_ProgID = SharedFunktionen.GetProgId()
 
         tbxPfad.Text = globalVorgaben.UGSPfad
         tbxDateiName.Text = "EvrovanUGS.UGS"
@@ -128,7 +128,7 @@ Public Class Ugs_Datei_Erzeugen
         If u.Create Then
             u.UgsSchreiben(UgsFortschritt, chkMitHKZ.Checked)
             u.Close()
-            EvrovanMsgBox.Show("Verarbeitung abgeschlossen", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Verarbeitung abgeschlossen", EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
 
     End Sub

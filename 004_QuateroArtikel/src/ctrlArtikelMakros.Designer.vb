@@ -144,7 +144,7 @@ Partial Class ctrlArtikelMakros
         Me.btnMakro10.Location = New System.Drawing.Point(492, 19)
         Me.btnMakro10.Name = "btnMakro10"
         Me.btnMakro10.Size = New System.Drawing.Size(40, 33)
-        Me.btnMakro10.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnMakro10.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnMakro10.EvrovanClickOnEnter = False
         Me.btnMakro10.EvrovanImageKey = Nothing
         Me.btnMakro10.TabIndex = 37
@@ -156,7 +156,7 @@ Partial Class ctrlArtikelMakros
         Me.btnMakro09.Location = New System.Drawing.Point(438, 19)
         Me.btnMakro09.Name = "btnMakro09"
         Me.btnMakro09.Size = New System.Drawing.Size(40, 33)
-        Me.btnMakro09.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnMakro09.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnMakro09.EvrovanClickOnEnter = False
         Me.btnMakro09.EvrovanImageKey = Nothing
         Me.btnMakro09.TabIndex = 36
@@ -168,7 +168,7 @@ Partial Class ctrlArtikelMakros
         Me.btnMakro08.Location = New System.Drawing.Point(384, 19)
         Me.btnMakro08.Name = "btnMakro08"
         Me.btnMakro08.Size = New System.Drawing.Size(40, 33)
-        Me.btnMakro08.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnMakro08.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnMakro08.EvrovanClickOnEnter = False
         Me.btnMakro08.EvrovanImageKey = Nothing
         Me.btnMakro08.TabIndex = 35
@@ -180,7 +180,7 @@ Partial Class ctrlArtikelMakros
         Me.btnMakro07.Location = New System.Drawing.Point(330, 19)
         Me.btnMakro07.Name = "btnMakro07"
         Me.btnMakro07.Size = New System.Drawing.Size(40, 33)
-        Me.btnMakro07.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnMakro07.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnMakro07.EvrovanClickOnEnter = False
         Me.btnMakro07.EvrovanImageKey = Nothing
         Me.btnMakro07.TabIndex = 34
@@ -192,7 +192,7 @@ Partial Class ctrlArtikelMakros
         Me.btnMakro06.Location = New System.Drawing.Point(276, 19)
         Me.btnMakro06.Name = "btnMakro06"
         Me.btnMakro06.Size = New System.Drawing.Size(40, 33)
-        Me.btnMakro06.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnMakro06.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnMakro06.EvrovanClickOnEnter = False
         Me.btnMakro06.EvrovanImageKey = Nothing
         Me.btnMakro06.TabIndex = 33
@@ -204,7 +204,7 @@ Partial Class ctrlArtikelMakros
         Me.btnMakro05.Location = New System.Drawing.Point(222, 19)
         Me.btnMakro05.Name = "btnMakro05"
         Me.btnMakro05.Size = New System.Drawing.Size(40, 33)
-        Me.btnMakro05.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnMakro05.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnMakro05.EvrovanClickOnEnter = False
         Me.btnMakro05.EvrovanImageKey = Nothing
         Me.btnMakro05.TabIndex = 32
@@ -216,7 +216,7 @@ Partial Class ctrlArtikelMakros
         Me.btnMakro04.Location = New System.Drawing.Point(168, 19)
         Me.btnMakro04.Name = "btnMakro04"
         Me.btnMakro04.Size = New System.Drawing.Size(40, 33)
-        Me.btnMakro04.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnMakro04.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnMakro04.EvrovanClickOnEnter = False
         Me.btnMakro04.EvrovanImageKey = Nothing
         Me.btnMakro04.TabIndex = 31
@@ -228,7 +228,7 @@ Partial Class ctrlArtikelMakros
         Me.btnMakro03.Location = New System.Drawing.Point(114, 19)
         Me.btnMakro03.Name = "btnMakro03"
         Me.btnMakro03.Size = New System.Drawing.Size(40, 33)
-        Me.btnMakro03.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnMakro03.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnMakro03.EvrovanClickOnEnter = False
         Me.btnMakro03.EvrovanImageKey = Nothing
         Me.btnMakro03.TabIndex = 30
@@ -240,7 +240,7 @@ Partial Class ctrlArtikelMakros
         Me.btnMakro02.Location = New System.Drawing.Point(60, 19)
         Me.btnMakro02.Name = "btnMakro02"
         Me.btnMakro02.Size = New System.Drawing.Size(40, 33)
-        Me.btnMakro02.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnMakro02.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnMakro02.EvrovanClickOnEnter = False
         Me.btnMakro02.EvrovanImageKey = Nothing
         Me.btnMakro02.TabIndex = 29
@@ -252,7 +252,7 @@ Partial Class ctrlArtikelMakros
         Me.btnMakro01.Location = New System.Drawing.Point(6, 19)
         Me.btnMakro01.Name = "btnMakro01"
         Me.btnMakro01.Size = New System.Drawing.Size(40, 33)
-        Me.btnMakro01.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnMakro01.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnMakro01.EvrovanClickOnEnter = False
         Me.btnMakro01.EvrovanImageKey = Nothing
         Me.btnMakro01.TabIndex = 28
@@ -278,7 +278,7 @@ Partial Class ctrlArtikelMakros
         Me.grdMakroKopf.EvrovanDGVColsNotInvisible = Nothing
         Me.grdMakroKopf.EvrovanDGVEditColumns = Nothing
         Me.grdMakroKopf.EvrovanDGVRegistryKey = ""
-        Me.grdMakroKopf.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NotSet
+        Me.grdMakroKopf.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdMakroKopf.EvrovanDGVStyle = True
         Me.grdMakroKopf.TabIndex = 27
         '
@@ -302,7 +302,7 @@ Partial Class ctrlArtikelMakros
         Me.grdMakroElemente.EvrovanDGVColsNotInvisible = Nothing
         Me.grdMakroElemente.EvrovanDGVEditColumns = Nothing
         Me.grdMakroElemente.EvrovanDGVRegistryKey = ""
-        Me.grdMakroElemente.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NotSet
+        Me.grdMakroElemente.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdMakroElemente.EvrovanDGVStyle = True
         Me.grdMakroElemente.TabIndex = 26
         '
@@ -372,7 +372,7 @@ Partial Class ctrlArtikelMakros
         Me.splitMakro.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.splitMakro.EvrovanSCPanel2MinSize = 25
         Me.splitMakro.EvrovanSCSplitterRegistryKey = "ctrlArtikelMakro"
-        Me.splitMakro.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.AutoSave
+        Me.splitMakro.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.splitMakro.EvrovanSplitterLineEnabled = True
         Me.splitMakro.TabIndex = 40
         '

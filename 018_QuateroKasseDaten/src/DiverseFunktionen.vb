@@ -249,6 +249,22 @@ Public Class DiverseFunktionen
 
     End Sub
 
+    ''' <summary>
+    ''' The customer whose customer card (Adressen.KundenKartenNr) has this number. Without one the
+    ''' ByRef values stay as they are.
+    ''' </summary>
+    Public Shared Sub AdresseSuchenÜberKartenNummer(ByVal KartenNummer As String, ByRef AdrNummer As Integer, ByRef AdrGruppe As Short, ByRef SuchName As String, ByRef Name1 As String)
+        Dim cmd As New SqlCommand("SELECT Nummer, Gruppe, Suchname, Name1 FROM Adressen WHERE KundenKartenNr = @Karte AND Gruppe = 1")
+        cmd.Parameters.AddWithValue("@Karte", KartenNummer)
+        Dim tbl = SqlConnector.GetData(cmd)
+        If tbl IsNot Nothing AndAlso tbl.Rows.Count > 0 Then
+            AdrNummer = UtilInt.NZ(tbl.Rows(0).Item("Nummer"), 0)
+            AdrGruppe = CShort(UtilInt.NZ(tbl.Rows(0).Item("Gruppe"), 0))
+            SuchName = UtilString.NZ(tbl.Rows(0).Item("Suchname"), "")
+            Name1 = UtilString.NZ(tbl.Rows(0).Item("Name1"), "")
+        End If
+    End Sub
+
     Public Shared Sub AdresseSuchenÜber_TELNORENNummer(ByVal KartenCode As String, ByRef AdrNummer As Integer, ByRef AdrGruppe As Short, ByRef SuchName As String, ByRef Name1 As String)
 
         'Kundenspezifische Sonderfunktion

@@ -837,6 +837,15 @@ Public Class clsDaten_AbschlussDaten_Row
             Row("RabattBetrag_Ohne") = value : PropertyChanged("RabattBetrag_Ohne")
         End Set
     End Property
+    ''' <summary>The id of the TSE's TAR export started at this closing ("" without one).</summary>
+    Public Property TarExportID As String
+        Get
+            Return UtilString.NZ(Row("TarExportID"))
+        End Get
+        Set(value As String)
+            Row("TarExportID") = value : PropertyChanged("TarExportID")
+        End Set
+    End Property
 
     Public Sub Löschen()
         Row.Delete()

@@ -38,7 +38,7 @@ Partial Public Class Anzahlung_SucheAnzeige_Klein
         ' SelectedItem is Nothing when the index is out of range or the list is empty. Scrolling
         ' is then skipped.
         If DirectCast((daGrid.grdAnzahlungen), Selector).SelectedItem IsNot Nothing Then
-            DirectCast((daGrid.grdAnzahlungen), Controls.DataGrid).ScrollIntoView(DirectCast((daGrid.grdAnzahlungen), Selector).SelectedItem)
+            DirectCast((daGrid.grdAnzahlungen), System.Windows.Controls.DataGrid).ScrollIntoView(DirectCast((daGrid.grdAnzahlungen), Selector).SelectedItem)
         End If
     End Sub
     Public Property SelektierteZeile() As Int32

@@ -18,9 +18,9 @@ Public Class BelegeAddieren
     ''' </summary>
     Private Sub DataGridCell_PreviewMouseLeftButtonDown(ByVal sender As Object, ByVal e As System.Windows.Input.MouseButtonEventArgs)
 
-        Dim uiElement As Controls.DataGridCell
+        Dim uiElement As System.Windows.Controls.DataGridCell
 
-        uiElement = TryCast(sender, Controls.DataGridCell)
+        uiElement = TryCast(sender, System.Windows.Controls.DataGridCell)
 
         If Not uiElement Is Nothing Then
             If Not uiElement.IsEditing AndAlso Not uiElement.IsReadOnly Then
@@ -37,7 +37,7 @@ Public Class BelegeAddieren
 
             ' The tick box is flipped here and the click is marked handled, so it is not processed
             ' again further down and the box changes only once per click.
-            If TypeOf uiElement.Content Is Controls.CheckBox Then
+            If TypeOf uiElement.Content Is System.Windows.Controls.CheckBox Then
                 ' Content is typed as Object, so IsChecked is resolved late-bound at run time.
                 uiElement.Content.IsChecked = Not uiElement.Content.isChecked
                 e.Handled = True

@@ -167,13 +167,13 @@ Public Class TagesUmsatzImVergleich
         ' where that culture expects that order.
         AbschlussDaten.Von_Datum = CDate(Now.Day & "." & Now.Month & "." & Now.Year & " 00:00")
         AbschlussDaten.Bis_Datum = CDate(Now.Day & "." & Now.Month & "." & Now.Year & " 23:59")
-        Anzahl_Heute = CInt(Math.Round(AbschlussDaten.Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Anzahl), 2))
-        Umsatz_Heute = Math.Round(AbschlussDaten.Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Umsatz), 2)
+        Anzahl_Heute = CInt(Math.Round(AbschlussDaten.Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Kunden_Anzahl), 2))
+        Umsatz_Heute = Math.Round(AbschlussDaten.Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Umsatz_Laden), 2)
         Dim Differenz As DateTime
         Dim heuteAusJahrZuvor As Boolean = True
         ' This must run before the date range is moved to the previous year below, because it
         ' reads the same object with today's range.
-        Umsatz_Heute += Math.Round(AbschlussDaten.Get_BesorgungsUmsatz(Daten.AbschlussDaten.eUmsatzArt.Brutto), 2)
+        Umsatz_Heute += Math.Round(AbschlussDaten.Get_BesorgungsUmsatz(Daten.AbschlussDaten.eUmsatzArt.Gesamt), 2)
         Differenz = Now
         lblHeute = Differenz.ToShortDateString
         Differenz = SharedFunktionen.WerkTagImLetztenJahr(Differenz)
@@ -182,10 +182,10 @@ Public Class TagesUmsatzImVergleich
         ' lblVorJahr.
         AbschlussDaten.Von_Datum = CDate(Differenz.Day & "." & Differenz.Month & "." & Differenz.Year & " 00:00")
         AbschlussDaten.Bis_Datum = CDate(Differenz.Day & "." & Differenz.Month & "." & Differenz.Year & " 23:59")
-        Anzahl_Vor = CInt(AbschlussDaten.Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Anzahl))
-        Umsatz_Vor = AbschlussDaten.Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Umsatz)
+        Anzahl_Vor = CInt(AbschlussDaten.Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Kunden_Anzahl))
+        Umsatz_Vor = AbschlussDaten.Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Umsatz_Laden)
         Dim VorjahrGleichesDatumAusWerkTag As Boolean = True
-        Umsatz_Vor += AbschlussDaten.Get_BesorgungsUmsatz(Daten.AbschlussDaten.eUmsatzArt.Brutto)
+        Umsatz_Vor += AbschlussDaten.Get_BesorgungsUmsatz(Daten.AbschlussDaten.eUmsatzArt.Gesamt)
 
         Umsatz_Diff_Absolut = Umsatz_Heute - Umsatz_Vor
         Anzahl_Diff_Absolut = Anzahl_Heute - Anzahl_Vor

@@ -674,7 +674,7 @@ Public Class clsUIAbschluss
             If Not Belletra.Basis.Variables.GlobalVar.Filialmodul_Gutschein_Offline Then
                 ' Online vouchers are loaded only when the branch module is not in offline voucher
                 ' mode.
-                Belletra.Basis.GutscheinOnline.LoadGutschriftenForAbschluss(VonDatum, BisDatum, KassenNr)
+                Belletra.Basis.GutscheinOnline.loadGutschriften(Belletra.Basis.GutscheinOnline.GutscheinErledigtEnum.Both, VonDatum:=VonDatum, BisDatum:=BisDatum)
             End If
 
             'Abschlussdaten zum Drucken füllen
@@ -916,7 +916,7 @@ Public Class clsUIAbschluss
                 Dim objClient As Belletra.POS.FiskalyConnector.FiskalyClient
                 objClient = KassenSichV.getClient(GlobalVar.Fiskaly_TssVersion)
                 Dim Pfad As String = App.ProgPfad.DatenPfad & "Kasse\Abschluss"
-                Dim obj As Belletra.POS.FiskalyConnector.Datenklassen.FiskalyTarExport = objClient.CreateTarExport(GlobalVar.Fiskaly_TssID, objClient.getClientId(KassenNr), VonDatum, Now, Pfad, CStr(AbschlussNr))
+                Dim obj As Belletra.POS.FiskalyConnector.Datenklassen.FiskalyExport = objClient.CreateTarExport(GlobalVar.Fiskaly_TssID, objClient.getClientId(KassenNr), VonDatum, Now, Pfad, CStr(AbschlussNr), Nothing)
                 ' The row is saved a second time only when an export ID came back. An empty or
                 ' missing result leaves TarExportID unchanged.
                 If Not obj Is Nothing AndAlso Not obj.Id = "" Then

@@ -892,7 +892,7 @@ Public Class clsUIAbschlussStatistik
         objBerechnungen.Bis_Datum = WerkTagImLetztenJahr(Now)
       End If
 
-      Me.Letztes_Jahr = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.VorjahresUmsatz)
+      Me.Letztes_Jahr = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Umsatz_Gesamt)
     Else
       Me.Letztes_Jahr = 0
     End If
@@ -918,7 +918,7 @@ Public Class clsUIAbschlussStatistik
         objBerechnungen.Bis_Datum = WerkTagImLetztenJahr(Now)
       End If
 
-      Me.VorJahr_Monat = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.VorjahresUmsatz)
+      Me.VorJahr_Monat = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Umsatz_Gesamt)
     Else
       Me.VorJahr_Monat = 0
     End If
@@ -943,7 +943,7 @@ Public Class clsUIAbschlussStatistik
         objBerechnungen.Bis_Datum = WerkTagImLetztenJahr(Now)
       End If
 
-      Me.VorJahr_Woche = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.VorjahresUmsatz)
+      Me.VorJahr_Woche = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Umsatz_Gesamt)
     Else
       Me.VorJahr_Woche = 0
     End If
@@ -966,21 +966,21 @@ Public Class clsUIAbschlussStatistik
       objBerechnungen.Bis_Datum = m_HauptForm.BisDatum
 
       Me.Rechnungen = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Rechnungen)
-      Me.Einzahlungen = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.BarEinzahlung)
-      Me.Auszahlungen = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.BarAuszahlung)
-      Me.Auszahlungen_Halb = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.BarAuszahlung_Halb)
-      Me.Auszahlungen_Voll = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.BarAuszahlung_Voll)
-      Me.Auszahlungen_Ohne = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.BarAuszahlung_Ohne)
-      Me.Gutscheine = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.GutscheineVerkauft)
-      Me.Gutschriften = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.GutscheineBezahltEingelöst)
+      Me.Einzahlungen = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Einzahlung)
+      Me.Auszahlungen = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Auszahlung)
+      Me.Auszahlungen_Halb = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Auszahlung_HalbeMwst)
+      Me.Auszahlungen_Voll = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Auszahlung_VolleMwst)
+      Me.Auszahlungen_Ohne = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Auszahlung_OhneMwst)
+      Me.Gutscheine = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Gutschein)
+      Me.Gutschriften = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Gutschrift)
 
-      Me.Artikel_Voll = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.MwSt_Voll)
-      Me.Artikel_Halb = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.MwSt_Halb)
-      Me.Artikel_Ohne = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.MwSt_Ohne)
+      Me.Artikel_Voll = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Artikel)
+      Me.Artikel_Halb = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Bücher)
+      Me.Artikel_Ohne = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.OhneMwst)
 
       ' CInt rounds the Double count to the nearest integer, with halves going to the even number.
-      Me.Anzahl_Kunden = CInt(objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.AnzahlKunden))
-      Me.Umsatz_Laden = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.TageseinnahmeLaden)
+      Me.Anzahl_Kunden = CInt(objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Kunden_Anzahl))
+      Me.Umsatz_Laden = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Umsatz_Laden)
 
       Me.ŔabattBetrag_Voll = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.RabattBetrag_Voll)
       Me.ŔabattBetrag_Halb = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.RabattBetrag_Halb)
@@ -1009,7 +1009,7 @@ Public Class clsUIAbschlussStatistik
         objBerechnungen.Bis_Datum = objDatum.Bis
         ' The current periods use the same data kind, VorjahresUmsatz, as the prior-year periods,
         ' so both sides of each comparison are computed the same way.
-        Me.Aktuelle_Woche = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.VorjahresUmsatz)
+        Me.Aktuelle_Woche = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Umsatz_Gesamt)
 
         Call Berechne_LetzteWoche(objBerechnungen)
 
@@ -1017,7 +1017,7 @@ Public Class clsUIAbschlussStatistik
         objDatum = UtilDate.GetEingrenzung("Aktueller Monat")
         objBerechnungen.Von_Datum = objDatum.Von
         objBerechnungen.Bis_Datum = objDatum.Bis
-        Me.Aktueller_Monat = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.VorjahresUmsatz)
+        Me.Aktueller_Monat = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Umsatz_Gesamt)
 
         Call Berechne_LetztenMonat(objBerechnungen)
 
@@ -1025,7 +1025,7 @@ Public Class clsUIAbschlussStatistik
         objDatum = UtilDate.GetEingrenzung("Aktuelles Jahr")
         objBerechnungen.Von_Datum = objDatum.Von
         objBerechnungen.Bis_Datum = objDatum.Bis
-        Me.Aktuelles_Jahr = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.VorjahresUmsatz)
+        Me.Aktuelles_Jahr = objBerechnungen.Get_AbschlussDaten(AbschlussDaten.DatenArt_Abschluss.Umsatz_Gesamt)
 
         Call Berechne_LetztesJahr(objBerechnungen)
       End If

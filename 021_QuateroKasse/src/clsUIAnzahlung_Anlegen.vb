@@ -132,7 +132,7 @@ Public Class clsUIAnzahlung_Anlegen
         ' A zero amount is never saved. Retry keeps the screen open and refocuses the amount box
         ' if it has been captured; any other answer closes without saving.
         If UtilDouble.NumLeer(Me.Betrag) Then
-            If EvrovanMsgBox.Show("Es kann keine Anzahlung mit Betrag 0 angelegt werden", EvrovanMsgBoxStyle.AbortRetryIgnore + EvrovanMsgBoxStyle.DefaultButton1, "Betrag korrigieren", "Abbrechen", "Anzahlungsbetrag 0") = EvrovanMsgBoxResult.Retry Then
+            If EvrovanMsgBox.Show("Es kann keine Anzahlung mit Betrag 0 angelegt werden", EvrovanMsgBoxStyle.ButtonYesNoCustum + EvrovanMsgBoxStyle.DefaultButtonYes, "Betrag korrigieren", "Abbrechen", "Anzahlungsbetrag 0") = EvrovanMsgBoxResult.EvrovanYes Then
                 If Not AnzahlungBetragFeldInForm Is Nothing Then
                     VisualTools.Focus(AnzahlungBetragFeldInForm)
                 End If

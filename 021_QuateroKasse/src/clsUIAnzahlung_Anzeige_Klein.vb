@@ -142,7 +142,7 @@ Public Class clsUIAnzahlung_Anzeige_Klein
         ' number and label unchanged.
         If AktuelleZeile_Anzahlung_SchnellSuche >= 0 AndAlso Not Rows Is Nothing AndAlso Rows.Rows.Count > 0 Then
             ReservierungsNummer = CType(Rows.Rows(AktuelleZeile_Anzahlung_SchnellSuche), clsDaten_Anzahlungen_Row_Definition).ReservierungsNummer
-            btnOK_Text = CType(Rows.Rows(AktuelleZeile_Anzahlung_SchnellSuche), clsDaten_Anzahlungen_Row_Definition).Betrag.SetNachkomma(2).ToString & "€"
+            btnOK_Text = UtilDouble.SetNachkomma(CType(Rows.Rows(AktuelleZeile_Anzahlung_SchnellSuche), clsDaten_Anzahlungen_Row_Definition).Betrag, 2).ToString & "€"
         End If
     End Sub
     ''' <summary>

@@ -74,7 +74,7 @@ Public Class clsUIBelegeTools_Storno
 
 
         ' Only a Yes answer changes anything; any other result leaves the receipt as it is.
-        Select Case Show("Beleg: " & m_objBelegeTools.AktBelegNr, EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.DefaultButton2 _
+        Select Case Show("Beleg: " & m_objBelegeTools.AktBelegNr, EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.DefaultButtonNo _
         + EvrovanMsgBoxStyle.PictureInformation, stext, "Abbrechen", "Storno")
             Case EvrovanMsgBoxResult.EvrovanYes
                 Dim objBeleg As New clsDaten_Belege(m_objBelegeTools.KassenNrVomBeleg, m_objBelegeTools.AktBelegNr)

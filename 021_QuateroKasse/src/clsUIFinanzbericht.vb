@@ -1017,7 +1017,7 @@ Public Class clsUIFinanzbericht
         ' This uses the same terminal range and combined date-and-time window as the calculation.
         ' A message appears only when the check returns text.
         tmpBelege.GOBD_Daten_Pruefen(Von_KassenNr, Bis_KassenNr, Von_DatumeUndUhrZeit, Bis_DatumeUndUhrZeit, strErgebnis, True)
-        If Not strErgebnis.IsStringLeer Then
+        If Not UtilString.IsStringLeer(strErgebnis) Then
             MsgBox(strErgebnis)
         End If
     End Sub
@@ -1039,53 +1039,53 @@ Public Class clsUIFinanzbericht
             ' Each assignment goes through its setter, so every figure raises its own change
             ' notification for the bindings.
             Rechnungen = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Rechnungen)
-            Einzahlungen = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Einzahlungen)
-            Auszahlungen = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Auszahlungen)
+            Einzahlungen = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Einzahlung)
+            Auszahlungen = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Auszahlung)
             Gutscheine = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Gutschein)
             Gutschriften = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Gutschrift)
             Artikel_Voll = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Artikel)
             Artikel_Halb = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Bücher)
             Artikel_Ohne = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.OhneMwst)
-            Artikel_Voll_Aus = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Anzahl_Artikel_Voll)
-            Artikel_Halb_Aus = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Anzahl_Artikel_Halb)
-            Artikel_Ohne_Aus = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Anzahl_Artikel_Ohne)
-            Abschöpfungen = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Abschöpfung_Ist)
+            Artikel_Voll_Aus = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Auszahlung_VolleMwst)
+            Artikel_Halb_Aus = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Auszahlung_HalbeMwst)
+            Artikel_Ohne_Aus = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Auszahlung_OhneMwst)
+            Abschöpfungen = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Abschöpfung)
 
 
             ' With the flag set, the amount comes from the closing turnover and the count is
             ' forced to 0. Without it, both the Soll amount and the Soll count are read. The same
             ' rule holds for the card blocks below and the book-cheque block.
             If TeleAusAbschluss Then
-                Soll_Betrag_Telecash = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Teleecash_Umsatz)
+                Soll_Betrag_Telecash = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Telecash_Soll_ÜberAbschluss)
                 Soll_Anz_Telecash = 0
             Else
-                Soll_Betrag_Telecash = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Soll_Telecash)
-                Soll_Anz_Telecash = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Soll_Anz_Telecash)
+                Soll_Betrag_Telecash = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Telecash_Soll)
+                Soll_Anz_Telecash = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Telecash_Anzahl)
             End If
             If KreditAusAbschluss Then
-                Soll_Betrag_Kredit = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Kreditkarte_Umsatz)
+                Soll_Betrag_Kredit = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.KreditKarten_Soll_ÜberAbschluss)
                 Soll_Anz_Kredit = 0
             Else
-                Soll_Betrag_Kredit = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Soll_Kredit)
-                Soll_Anz_Kredit = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Soll_Anz_Kredit)
+                Soll_Betrag_Kredit = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.KreditKarten_Soll)
+                Soll_Anz_Kredit = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.KreditKarten_Anzahl)
             End If
             If MaestroAusAbschluss Then
-                Soll_Betrag_Maestro = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Maestro_Umsatz)
+                Soll_Betrag_Maestro = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Maestro_Soll_ÜberAbschluss)
                 Soll_Anz_Maestro = 0
             Else
-                Soll_Betrag_Maestro = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Soll_Maestro)
-                Soll_Anz_Maestro = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Soll_Anz_Maestro)
+                Soll_Betrag_Maestro = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Maestro_Soll)
+                Soll_Anz_Maestro = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Maestro_Anzahl)
             End If
             If LastSchriftAusAbschluss Then
-                Soll_Betrag_LastSchrift = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Lastschrift_Umsatz)
+                Soll_Betrag_LastSchrift = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Lastschriften_Soll_ÜberAbschluss)
                 Soll_Anz_LastSchrift = 0
             Else
-                Soll_Betrag_LastSchrift = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Soll_Lastschrift)
-                Soll_Anz_LastSchrift = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Soll_Anz_Lastschrift)
+                Soll_Betrag_LastSchrift = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Lastschriften_Soll)
+                Soll_Anz_LastSchrift = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Lastschriften_Anzahl)
             End If
 
-            Anzahl_Kunden = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.KundenAnzahl)
-            Umsatz_Laden = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Kassenumsatz_Laden)
+            Anzahl_Kunden = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Kunden_Anzahl)
+            Umsatz_Laden = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Umsatz_Laden)
             ' This relies on the six properties above already being assigned in this run, so it
             ' must stay after them. For example, articles 100 + 50 + 0, vouchers 20, invoices 30
             ' and deposits 10 give 210. Abschöpfungen and the card amounts are not included.
@@ -1103,11 +1103,11 @@ Public Class clsUIFinanzbericht
                               Rechnung_Gutschriften_Voll, Rechnung_Gutschriften_Halb, Rechnung_Gutschriften_Ohne)
 
             If BücherScheckAusAbschluss Then
-                Soll_Betrag_BücherScheck = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.BüchershecksUmsatz)
+                Soll_Betrag_BücherScheck = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.BücherSchecks_Soll_ÜberAbschluss)
                 Soll_Anz_BücherScheck = 0
             Else
-                Soll_Betrag_BücherScheck = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Soll_BüchersCheck)
-                Soll_Anz_BücherScheck = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.Soll_Anz_BüchersCheck)
+                Soll_Betrag_BücherScheck = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.BücherSchecks_Soll)
+                Soll_Anz_BücherScheck = .Get_AbschlussDaten(Daten.AbschlussDaten.DatenArt_Abschluss.BücherSchecks_Anzahl)
             End If
 
             ' Umsatz_Besorgung is read further up in this block, so this line must stay after it.
@@ -1175,7 +1175,7 @@ Public Class clsUIFinanzbericht
         ' Credit notes are loaded online only when the branch voucher module is not in offline
         ' mode.
         If Not Belletra.Basis.Variables.GlobalVar.Filialmodul_Gutschein_Offline Then
-            Belletra.Basis.GutscheinOnline.LoadGutschriftenForAbschluss(Von_Datum, Bis_Datum, Von_KassenNr)
+            Belletra.Basis.GutscheinOnline.loadGutschriften(Belletra.Basis.GutscheinOnline.GutscheinErledigtEnum.Both, VonDatum:=Von_Datum, BisDatum:=Bis_Datum)
         End If
 
 

@@ -282,6 +282,22 @@ Partial Public Class clsUIGutschein_Anzeige_Klein                               
         End Set
     End Property
 
+    ''' <summary>
+    ''' Assigns a customer picked in the address search to the selected voucher (read by its
+    ''' number, which gives its register) and shows the list again.
+    ''' </summary>
+    Private Sub AdresseZuOrdnen()
+        If UtilInt.NumLeer(GutschriftNr) Then Return
+        Dim adr = BelleTra.Adressen.Allgemein.Adresse.Suchen(BelleTra.Adressen.Allgemein.AdrGruppe.Kunde)
+        If adr Is Nothing Then Return
+        Dim objGutschein As New Daten.clsDaten_Gutscheine
+        objGutschein.GutschriftNr = GutschriftNr
+        If objGutschein.Lesen(False, True) Then
+            objGutschein.AdresseZuordnen(CShort(adr.Gruppe), adr.Nummer)
+            GefundeneGutscheinAnzeigen()
+        End If
+    End Sub
+
     Private Sub GutscheinNummerLesen()
         If Me.SelectedItemList IsNot Nothing AndAlso Me.SelectedItemList.Count > 0 AndAlso Rows.Rows.Count > 0 Then
             ' Setting GutschriftNr also loads the sales that used this voucher.

@@ -25,7 +25,7 @@ Public Class clsUIGutschein_Historie_Vorgänge
 
     Public Sub GS_VorgängeAnzeigen()
         ' With no voucher number the list becomes Nothing, and the view is still notified.
-        If NumLeer(objHistorie.gsNummer) Then
+        If UtilInt.NumLeer(objHistorie.gsNummer) Then
             dtGefundeneGutscheine_Vorgänge = Nothing
         Else
             dtGefundeneGutscheine_Vorgänge = objGutscheinDaten_Vorgänge.Get_VorgängeFromGutschein(objHistorie.gsNummer)

@@ -271,7 +271,7 @@ Public Class clsUIGutscheine_Anlegen
                 ' A failure only shows a message. The -1 check below keeps a failed voucher out of
                 ' the sale.
                 If Not obj.NeuerGutschein() Then
-                    EvrovanMsgBox.Show("Fehler bei der Gutscheinanlage", EvrovanMsgBoxStyle.Error)
+                    EvrovanMsgBox.Show("Fehler bei der Gutscheinanlage", EvrovanMsgBoxStyle.PictureCritical)
                 End If
                 GutschriftNummer = obj.GutschriftNr
 

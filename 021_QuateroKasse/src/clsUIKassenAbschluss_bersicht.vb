@@ -22,7 +22,7 @@ Public Class clsUIKassenAbschlussÜbersicht
     Public ReadOnly Property Sichtbar_Belletra As Visibility
         Get
             Dim d As Boolean = True
-            Return Visibility.Visible
+            Return System.Windows.Visibility.Visible
         End Get
     End Property
     ''' <summary>
@@ -31,7 +31,7 @@ Public Class clsUIKassenAbschlussÜbersicht
     Public ReadOnly Property SichtBar_Evrovan As Visibility
         Get
             Dim d As Boolean = False
-            Return Visibility.Hidden
+            Return System.Windows.Visibility.Hidden
         End Get
     End Property
     Public Property MitStatistik As Boolean = True Implements IAbschlussForm.MitStatistik
@@ -187,7 +187,7 @@ Public Class clsUIKassenAbschlussÜbersicht
         End If
 
         Dim MyAccess As New EvrovanWpfAccessAufruf
-        MyAccess.RunFunctionWithArgs("AbschlussArtikelSeite3Drucken", Me.KassenNr, Me.SelectedItemList(0).VonDatum, Me.SelectedItemList(0).BisDatum, 0, 0, 0, Me.AbschlussNr, 1, "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚", "╚")
+        MyAccess.RunFunctionWithArgs("AbschlussArtikelSeite3Drucken", Me.KassenNr, Me.SelectedItemList(0).VonDatum, Me.SelectedItemList(0).BisDatum, 0, 0, 0, Me.AbschlussNr, 1)
     End Sub
 
     ''' <summary>
@@ -431,7 +431,7 @@ Public Class clsUIKassenAbschlussÜbersicht
     Public ReadOnly Property ArtikelFuerAuswertungSichtbar As Visibility
         Get
             Dim d As Boolean = True
-            Return Visibility.Visible
+            Return System.Windows.Visibility.Visible
         End Get
     End Property
 
@@ -482,9 +482,9 @@ Public Class clsUIKassenAbschlussÜbersicht
             m_Abschluss_NochNicht_Erzeugt = value
             Me.PropertyChanged("Abschluss_NochNicht_Erzeugt")
             If value = True Then
-                Me.AbschlussErzeugenSichtbar = Visibility.Visible
+                Me.AbschlussErzeugenSichtbar = System.Windows.Visibility.Visible
             Else
-                Me.AbschlussErzeugenSichtbar = Visibility.Hidden
+                Me.AbschlussErzeugenSichtbar = System.Windows.Visibility.Hidden
             End If
         End Set
     End Property
@@ -498,9 +498,9 @@ Public Class clsUIKassenAbschlussÜbersicht
             m_Abschluss_PDF_Vorhanden = value
             Me.PropertyChanged("Abschluss_PDF_Vorhanden")
             If value = True Then
-                Me.AbschlussPDFSichtbar = Visibility.Visible
+                Me.AbschlussPDFSichtbar = System.Windows.Visibility.Visible
             Else
-                Me.AbschlussPDFSichtbar = Visibility.Hidden
+                Me.AbschlussPDFSichtbar = System.Windows.Visibility.Hidden
             End If
         End Set
     End Property
@@ -515,9 +515,9 @@ Public Class clsUIKassenAbschlussÜbersicht
             m_AbschlussSeite2_PDF_Vorhanden = value
             Me.PropertyChanged("AbschlussSeite2_PDF_Vorhanden")
             If value = True Then
-                Me.AbschlussSeite2PDFSichtbar = Visibility.Visible
+                Me.AbschlussSeite2PDFSichtbar = System.Windows.Visibility.Visible
             Else
-                Me.AbschlussSeite2PDFSichtbar = Visibility.Hidden
+                Me.AbschlussSeite2PDFSichtbar = System.Windows.Visibility.Hidden
             End If
         End Set
     End Property

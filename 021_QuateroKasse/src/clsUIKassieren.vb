@@ -1065,7 +1065,7 @@ Public Class clsUIKassieren
     Public Sub KassierenStarten()
 
         Try
-            If CType(m_HauptForm.SichtBar_Initialien, eInitialienAnsicht) = eInitialienAnsicht.EingabeDateneingabe AndAlso m_HauptForm.InitialenSindLeer Then
+            If m_HauptForm.SichtBar_Initialien = System.Windows.Visibility.Visible AndAlso m_HauptForm.InitialenSindLeer Then
                 EvrovanWpfMsgBox.Show("Kasse", "Initialien", "Bitte geben Sie Ihr Mitarbeiterkürzel ein", "Initialien fehlen", "OK")
 
                 m_HauptForm.BezahltWurdeGeklickt = False
@@ -1618,7 +1618,7 @@ Public Class clsUIKassieren
     Private Function CheckPositionenFürLS() As Boolean
 
         ' True only when every position of the receipt is an invoice or Anzeigung_K0 line.
-        Return (UtilInt.NZ(SqlConnector.DCount("VorgangsArt", "KassenVorgänge", "KassenNr=" & m_HauptForm.KassenNr & " AND BelegNr=" & m_HauptForm.BelegNr & " AND Vorgangsart<>" & eVorgangsArt.Rechnung & " AND Vorgangsart<>" & CType(eVorgangsArt.Anzeigung_K0, eVorgangsArt)), 0) = 0)
+        Return (UtilInt.NZ(SqlConnector.DCount("VorgangsArt", "KassenVorgänge", "KassenNr=" & m_HauptForm.KassenNr & " AND BelegNr=" & m_HauptForm.BelegNr & " AND Vorgangsart<>" & clsDaten_Vorgänge.eVorgangsArt.Rechnung & " AND Vorgangsart<>" & clsDaten_Vorgänge.eVorgangsArt.Artikel), 0) = 0)
 
     End Function
     ''' <summary>
@@ -1635,7 +1635,7 @@ Public Class clsUIKassieren
                 ' Runs before the question, so an unsuitable receipt is cancelled without asking.
                 If CheckPositionenFürLS() = False Then
 
-                    EvrovanMsgBox.Show("Im aktuellen Kassenvorgang wurden Positionen gefunden, die nicht in einen Lieferschein gewandelt werden können",, "OK")
+                    EvrovanMsgBox.Show("Im aktuellen Kassenvorgang wurden Positionen gefunden, die nicht in einen Lieferschein gewandelt werden können", EvrovanMsgBoxStyle.ButtonOKOnly, "OK")
                     ZahlungAbbrechen()
                     Return False
                 End If
@@ -1970,7 +1970,7 @@ Public Class clsUIKassieren
 
         TagsUmsatzSchreiben()
 
-        If BelegDrucken(Daten.Bon.DruckArt.SMSBon, False, False, AdresseDrucken, Nothing, Handy) Then
+        If BelegDrucken(Daten.Bon.DruckArt.SMS, False, False, AdresseDrucken, Nothing, Handy) Then
             toDoKassierenFertig()
         End If
     End Sub
@@ -2024,7 +2024,7 @@ Public Class clsUIKassieren
 
         TagsUmsatzSchreiben()
 
-        If BelegDrucken(Daten.Bon.DruckArt.EMailBon, False, False, AdresseDrucken, objMailAddress) Then
+        If BelegDrucken(Daten.Bon.DruckArt.PDFPerMail, False, False, AdresseDrucken, objMailAddress) Then
             toDoKassierenFertig()
         End If
 
@@ -2491,7 +2491,7 @@ Public Class clsUIKassieren
             objDauerVorgänge = New Quatero.Kasse.Daten.clsDaten_KundenReservierungen
 
             For Each objZeile In m_HauptForm.objPositionen.Rows.Rows
-                If objZeile.VorgangsArt = CDbl(eVorgangsArt.Bestellung) Then
+                If objZeile.VorgangsArt = CDbl(clsDaten_Vorgänge.eVorgangsArt.Anzahlung) Then
                     objDauerVorgänge.ReservierungsNummer = objZeile.ArtikelNummer
                     objDauerVorgänge.BestellungNachBezahlungFreigeben(-1)
                 End If

@@ -297,7 +297,7 @@ Public Class clsUILieferschein_Anzeige_Klein
                 Vorgabewerte.SqlConnector.RunSql("Update KleinteilElemente Set Kopieren=0 WHERE KopfNummer=" & nr)
                 For Each dtRow As DataRow In dtGefundeneLieferscheine_Vorgänge.Rows
                     If dtRow.Item("OK") <> 0 Then
-                        Dim lfdNr As Long = Convert.ToInt64(dtRow.Item("LaufendeNummer"), CultureInfo.InvariantCulture)
+                        Dim lfdNr As Long = System.Convert.ToInt64(dtRow.Item("LaufendeNummer"), CultureInfo.InvariantCulture)
                         Vorgabewerte.SqlConnector.RunSql("Update KleinteilElemente Set Kopieren=1 WHERE KopfNummer=" & nr & " AND LaufendeNummer=" & lfdNr)
 
                         ' A chosen line with a BundleArtikel value pulls in every line of the

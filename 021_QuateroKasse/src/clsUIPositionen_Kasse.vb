@@ -761,7 +761,7 @@ Public Class clsUIPositionen_Kasse
         ' Any other hit leaves the method without adding a line.
         If Not KeineSucheNachReservierung Then
             m_HauptForm.KassenTitelSetzen("ArtikelDatenSuchen 06", False)
-            If objArtikelDaten.ArtikelKommtVonOrt = Daten.ArtikelSatz_DORDEREL.eArtikelKommtVonOrt.Schulbuch Then
+            If objArtikelDaten.ArtikelKommtVonOrt = Daten.ArtikelSatz_DORDEREL.eArtikelKommtVonOrt.NurLagerArtikel Then
                 m_HauptForm.KassenTitelSetzen("ArtikelDatenSuchen 07", False)
                 'hier muss sowohl bei suchbegriff 0392201107 Als auch 3941094301 weitere Verarbeitung stattfinden
             Else
@@ -781,13 +781,13 @@ Public Class clsUIPositionen_Kasse
         If UtilInt.NZ(objArtikelDaten.ArtikelID, 0) > 0 And objArtikelDaten.Menge > 1 Then
             m_HauptForm.KassenTitelSetzen("ArtikelDatenSuchen 10", False)
             m_HauptForm.KassenTitelSetzen("ArtikelDatenSuchen 11", False)
-            Dim suchtyp As WhichKeyType
+            Dim suchtyp As LiBraSBiblio.WhichKeyType
 
             ' The search term picks the branch. For GtinIsbnEanMCodeUndWeiter the ISSN lookup is
             ' used, based on the current Vk2. All other key types use getPriceInfo, run through
             ' VK2FeldSetzen with the VAT code.
             suchtyp = ArtikelBase.WhichKey(objArtikelDaten.Suchbegriff, False)
-            If suchtyp <> WhichKeyType.GtinIsbnEanMCodeUndWeiter Then
+            If suchtyp <> LiBraSBiblio.WhichKeyType.eIsISSN Then
                 objArtikelDaten.Vk2 = Vorgabewerte.VK2FeldSetzen(UtilDouble.NZ(artikel.getPriceInfo(objArtikelDaten.Menge).VK, 0), UtilInt.NZ(objArtikelDaten.MwstKz))
                 ' Vk1 is replaced only when the quantity lookup gives a discounted price that
                 ' NumLeer does not count as empty. Otherwise the Vk1 from the search stays.

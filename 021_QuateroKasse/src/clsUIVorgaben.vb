@@ -250,9 +250,9 @@ Public Class clsUIVorgaben
             If objKassen.Rows.Count > 0 Then
                 ' Kassen_AktiveZeile must be a valid row index. The only check made is that at
                 ' least one row exists.
-                objKassen.KassenNr = CType(objKassen.Rows(Kassen_AktiveZeile), Kassen.KassenRow).KassenNr
+                objKassen.KassenNr = CType(objKassen.Rows(Kassen_AktiveZeile), clsDaten_Kassen_Row).KassenNr
                 Dim _BelegeAdapter As New KassenBelegeTableAdapters.KassenBelegeTableAdapter
-                Dim _AnzahlBelege As Integer? = _BelegeAdapter.AnzahlBelegeInKasse(CType(objKassen.Rows(Kassen_AktiveZeile), Kassen.KassenRow).KassenNr)
+                Dim _AnzahlBelege As Integer? = _BelegeAdapter.AnzahlBelegeInKasse(CType(objKassen.Rows(Kassen_AktiveZeile), clsDaten_Kassen_Row).KassenNr)
                 If _AnzahlBelege Is Nothing Then _AnzahlBelege = 0
 
                 ' A register with any receipt is never deleted.
@@ -261,11 +261,11 @@ Public Class clsUIVorgaben
                     Exit Sub
                 End If
 
-                Select Case EvrovanWpfMsgBox.Show("Kasse_Einstellungen", "Kasse löschen", "Möchten Sie die Kasse " & CType(objKassen.Rows(Kassen_AktiveZeile), Kassen.KassenRow).KassenNr.ToString & " löschen", "Kasse löschen", "Löschen", "Abbrechen")
+                Select Case EvrovanWpfMsgBox.Show("Kasse_Einstellungen", "Kasse löschen", "Möchten Sie die Kasse " & CType(objKassen.Rows(Kassen_AktiveZeile), clsDaten_Kassen_Row).KassenNr.ToString & " löschen", "Kasse löschen", "Löschen", "Abbrechen")
                     ' Only a return value of 6 deletes. Any other answer leaves the register in
                     ' place.
                     Case 6
-                        CType(objKassen.Rows(Kassen_AktiveZeile), Kassen.KassenRow).Löschen()
+                        CType(objKassen.Rows(Kassen_AktiveZeile), clsDaten_Kassen_Row).Löschen()
                         ' The list is reloaded so that the rows and the Kassen_AktiveZeile indexes
                         ' match the stored state after the deletion.
                         objKassen.Get_AlleKassen()
@@ -402,7 +402,7 @@ Public Class clsUIVorgaben
         Dim objAdresse As Adresse
         ' The search is limited to the table-number address group. A cancelled search returns
         ' Nothing and leaves the button unchanged.
-        objAdresse = Adresse.Suchen(AdrGruppe.Tischnummer)
+        objAdresse = Adresse.Suchen(AdrGruppe.Personal)
         If objAdresse IsNot Nothing Then
             ' Only AdrNummer is replaced here. Initialien keeps its previous value.
             CType(objTasten.Rows(AktuelleZeile_Tasten), cls_Daten_Kasse_StartTasten_Row_Definition).AdrNummer = objAdresse.Nummer

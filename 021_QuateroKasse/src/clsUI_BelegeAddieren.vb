@@ -143,7 +143,7 @@ Public Class clsUI_BelegeAddieren
 
         ' Change is the amount given minus the total. For example, 50 given on 42.30 gives 7.70.
         ' If too little is given, the result is negative.
-        ZurückBetrag = NZ(GegebenBetrag, 0) - NZ(SummeZahlungsBetrag, 0)
+        ZurückBetrag = Quatero.Basis.Datentypen.UtilDouble.NZ(GegebenBetrag, 0) - Quatero.Basis.Datentypen.UtilDouble.NZ(SummeZahlungsBetrag, 0)
 
 
         ' Runs on every recompute, so the display also updates whenever GegebenBetrag is set.

@@ -241,7 +241,7 @@ Public Class clsUiAnzahlung_Historie
         Dim ret As Windows.MessageBoxResult = WPF.EvrovanWpfMsgBox.ShowSimple(Meld, "Anzahlung sind verjährt", "Auf erledigt setzen", "Abbrechen", WPF.EvrovanWpfMsgBox.FocusedButton.Button2)
         If ret = MessageBoxResult.Yes Then
             SqlConnector.RunSql("UPDATE Kasse_Anzahlungen SEt Erledigt=1 WHERE Erledigt=0 AND AnlageZeit<'" & UtilDate.DateToSQLFormat(relDat) & "'")
-            ProgLog.Anlegen(ProgLog.EvrovanModul.clsUiAnzahlung_Historie, "Alle Anzahlungen auf erledigt ab:" & relDat.ToShortDateString)
+            ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Alle Anzahlungen auf erledigt ab:" & relDat.ToShortDateString)
         End If
     End Sub
 

@@ -272,7 +272,7 @@ Public Class clsUiAuszahlungen
 
         ' A cashier is only required for a real payout; cancelling skips the check. Without
         ' one, nothing is booked and the focus is sent to the cashier selection.
-        If Abbruch = False AndAlso NumLeer(Kassierer) Then
+        If Abbruch = False AndAlso UtilInt.NumLeer(Kassierer) Then
             Basis.WPF.EvrovanWpfMsgBox.Show("Kasse", "Auszahlung", "Bitte wählen Sie den Kassierer", "Kassierer fehlt", "OK")
             Me.PersonalFocusSetzen = True
             Return False

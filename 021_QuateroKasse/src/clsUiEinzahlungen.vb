@@ -165,7 +165,7 @@ Public Class clsUiEinzahlungen
     ''' </summary>
     Private Sub Init()
         colZahlungsArt = VorgabenVerwalten.globalVorgaben.GetZahlungsArtCollection_BarundElektro
-        ZahlungsArt = eZahlungsart.Bar
+        ZahlungsArt = eZahlungsArten.Bar
         Me._ZahlungAktiv = False
 
     End Sub

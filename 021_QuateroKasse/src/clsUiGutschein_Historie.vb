@@ -214,11 +214,11 @@ Public Class clsUiGutschein_Historie
     End Property
     Private Sub GSLöschen()
         If UtilInt.NumLeer(Kassierer) Then
-            EvrovanWpfMsgBox.Show("Kasse", "GSLöschen", "Bitte wählen Sie einen Kassierer", "Kein Kassierer")
+            EvrovanWpfMsgBox.Show("Kasse", "GSLöschen", "Bitte wählen Sie einen Kassierer", "Kein Kassierer", "OK")
             Return
         End If
         If IsStringLeer(GSNummer) Then
-            EvrovanWpfMsgBox.Show("Kasse", "GSLöschen", "Bitte wählen Sie einen Gutschein", "Kein Gutschein gewählt")
+            EvrovanWpfMsgBox.Show("Kasse", "GSLöschen", "Bitte wählen Sie einen Gutschein", "Kein Gutschein gewählt", "OK")
             Return
         End If
         ' Settled vouchers cannot be paid out. This branch deliberately does nothing and shows no
@@ -248,7 +248,7 @@ Public Class clsUiGutschein_Historie
     ''' </summary>
     Private Sub AktuellenGSAufErledigt(Optional OhneFrage As Boolean = False)
         If IsStringLeer(GSNummer) Then
-            EvrovanWpfMsgBox.Show("Kasse", "GSLöschen", "Bitte wählen Sie einen Gutschein", "Kein Gutschein gewählt")
+            EvrovanWpfMsgBox.Show("Kasse", "GSLöschen", "Bitte wählen Sie einen Gutschein", "Kein Gutschein gewählt", "OK")
             Return
         End If
 
@@ -270,11 +270,11 @@ Public Class clsUiGutschein_Historie
                     ' Outside offline mode the central voucher service is updated first. The local
                     ' row changes only when that update returns True. Otherwise only an error
                     ' message is shown and the local state stays as it was.
-                    If Belletra.Basis.GutscheinOnline.Update(GutscheinVonFilialNr, GSNummer, GSBetrag, True, Bemerkung:=strBem) = True Then
+                    If Belletra.Basis.GutscheinOnline.Update(GutscheinVonFilialNr, GSNummer, GSBetrag, True, False, strBem, False) = True Then
                         SqlConnector.RunSql("UPDATE Kasse_Gutschriften Set Erledigt=1,Bemerkung='" & strBem & "',Eingelöst_Am= cast('" & Now.ToString() & "' as DateTime) WHERE Kasse_Gutschriften.GutschriftNr=" & CLng(GSNummer) & " AND Kasse_Gutschriften.Filiale=" & GutscheinVonFilialNr)
                         ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Gutschein auf erledigt: " & GSNummer, ProgLog.Wichtigkeit.kritisch)
                     Else
-                        EvrovanWpfMsgBox.Show("clsUiGutschein_Historie", "Gutschein bearbeiten", "Gutschein konnte nicht aktualisiert werden.", "Fehler beim bearbeiten des Gutscheins")
+                        EvrovanWpfMsgBox.Show("clsUiGutschein_Historie", "Gutschein bearbeiten", "Gutschein konnte nicht aktualisiert werden.", "Fehler beim bearbeiten des Gutscheins", "OK")
                     End If
                 End If
 
@@ -288,11 +288,11 @@ Public Class clsUiGutschein_Historie
                     ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Gutschein auf nicht erledigt: " & GSNummer, ProgLog.Wichtigkeit.kritisch)
                 Else
 
-                    If Belletra.Basis.GutscheinOnline.Update(GutscheinVonFilialNr, GSNummer, GSBetrag, Erledigt:=False, Eingelöst:=False, Bemerkung:="") = True Then
+                    If Belletra.Basis.GutscheinOnline.Update(GutscheinVonFilialNr, GSNummer, GSBetrag, False, False, "", False) = True Then
                         SqlConnector.RunSql("UPDATE Kasse_Gutschriften Set Erledigt=0 WHERE Kasse_Gutschriften.GutschriftNr=" & CLng(GSNummer))
                         ProgLog.Anlegen(ProgLog.EvrovanModul.Kasse, "Gutschein auf nicht erledigt: " & GSNummer, ProgLog.Wichtigkeit.kritisch)
                     Else
-                        EvrovanWpfMsgBox.Show("clsUiGutschein_Historie", "Gutschein bearbeiten", "Gutschein konnte nicht aktualisiert werden.", "Fehler beim bearbeiten des Gutscheins")
+                        EvrovanWpfMsgBox.Show("clsUiGutschein_Historie", "Gutschein bearbeiten", "Gutschein konnte nicht aktualisiert werden.", "Fehler beim bearbeiten des Gutscheins", "OK")
                     End If
                 End If
 
@@ -367,7 +367,7 @@ Public Class clsUiGutschein_Historie
                 Case lorreZo.GutscheinListenTyp.Offen
                     z = Belletra.Basis.GutscheinOnline.GutscheinErledigtEnum.Nein
             End Select
-            Dim x = Belletra.Basis.GutscheinOnline.loadGutschriften(z, 0, "", "", datum_von:=AuswahlVonDatum, datum_bis:=AuswahlBisDatum)
+            Belletra.Basis.GutscheinOnline.loadGutschriften(z, 0, "", "", VonDatum:=AuswahlVonDatum, BisDatum:=AuswahlBisDatum)
         End If
 
         ' A negative AdrNummer (no customer filter) is passed to the print list as 0.

@@ -100,7 +100,7 @@ Partial Public Class clsUiKasseMain
                 '' Es muss die Reservierungszeile mit der Reservierungsnummer erfasst sein, das Vorgangsartikel muss true sein.
                 If UtilString.NZ(objPositionen.SelektierteZeile.ReservierungsNummer, "") <> "" And UtilBool.NZ(objPositionen.SelektierteZeile.VorgangsArtikel, False) = True Then
 
-                    Select Case EvrovanWpfMsgBox.Show("clsUIKasseMain", "Rückgabe einer Reservierung", "Beim aktuellen Artikel handelt es sich um eine Kundenreservierung", "Rückgabe einer Reservierung", "Reservierung in Lager buchen", "Artikel in Lager buchen", "Abbrechen")
+                    Select Case EvrovanWpfMsgBox.Show("clsUIKasseMain", "Rückgabe einer Reservierung", "Beim aktuellen Artikel handelt es sich um eine Kundenreservierung", "Rückgabe einer Reservierung", "Reservierung in Lager buchen", "Artikel in Lager buchen", "Abbrechen", Nothing, "")
 
                         ' 6 and 7 are the Yes and No results of the three-button dialog, and any
                         ' other result falls through without a change. Each booking step below
@@ -113,7 +113,7 @@ Partial Public Class clsUiKasseMain
 
                                 ' EingabeMenge still has its original sign here, because this
                                 ' branch never negates it.
-                                If BelleTra.Artikel.Allgemein.Buchung.LagerBuchen(objPositionen.SelektierteZeile.ArtikelIdent, objPositionen.SelektierteZeile.EingabeMenge, 0, 0, 0, "", 0, False, False, DateTime.MinValue, DateTime.MinValue, True, "Reservierung in Lager") Then
+                                If BelleTra.Artikel.Allgemein.Buchung.LagerBuchen(objPositionen.SelektierteZeile.ArtikelIdent, objPositionen.SelektierteZeile.EingabeMenge, 0, 0, 0, "", 0, False, False, DateTime.MinValue, DateTime.MinValue, True, "Reservierung in Lager", 0, "") Then
 
                                     BelleTra.Artikel.Allgemein.Reservierung.ReservierungRückgabeVermerken(objPositionen.SelektierteZeile.ReservierungsNummer, objPositionen.SelektierteZeile.EingabeMenge)
 
@@ -194,6 +194,7 @@ Partial Public Class clsUiKasseMain
 #End Region
 
 #Region "Do99Kasse"
+    Private _MerkeKasse As Integer
     Private Property MerkeKasse As Integer
         Get
             Return _MerkeKasse
@@ -279,7 +280,7 @@ Partial Public Class clsUiKasseMain
 
             objAbschlussDaten.KassenNr = KassenNr
 
-            If objAbschlussDaten.BelegOhneAbschlussAufPlausiChecken(strMsgPlausiCheckText, intBelegNr) = False Then
+            If objAbschlussDaten.BelegOhneAbschlussAufPlausiChecken(strMsgPlausiCheckText, intBelegNr, True) = False Then
 
                 ' The storno step runs only when the check returned a receipt number that NumLeer
                 ' does not report as empty.
@@ -298,7 +299,7 @@ Partial Public Class clsUiKasseMain
 
                             '' Storno des Beleges durchführen
                             objBelegeDaten.BelegNr = intBelegNr
-                            boolStorno = objBelegeDaten.Storno("Fehlerhafter Beleg")
+                            boolStorno = objBelegeDaten.Storno("Fehlerhafter Beleg", False, True, False)
 
                             '' (AccessDoEvents)
                             App.AccessDoEvents()
@@ -526,6 +527,7 @@ Partial Public Class clsUiKasseMain
 #End Region
 
 #Region "KasseMussNeuGestartetWerden"
+    Private _KasseMussNeuGestartetWerden As Boolean
     Public Property KasseMussNeuGestartetWerden As Boolean
         Get
             Return _KasseMussNeuGestartetWerden
@@ -615,8 +617,8 @@ Partial Public Class clsUiKasseMain
             ''Neu seit dem 24.05.2021 Falls es keine Firmierung gibt, wird davon ausgegangen das Deutschland die Ausnahme sein soll.
             If GlobalVar.getFirmierung.Land = "" Or GlobalVar.getFirmierung.Land = "D" Or GlobalVar.getFirmierung.Land = "DE" Then
                 If GlobalVar.LiBraSRegistierung.KassenSichV_AnzahlKassen > 0 Then
-                    EvrovanWpfMsgBox.Show("Kasse", "KassenSichV wird aktiviert", "Die Kassensicherungsverordnung ist ab heute verpflichtend und wird nun aktiviert.", "KassenSichV wird aktiviert")
-                    GlobalVar.UpdateTSSVersion(GlobaleVariablen.TssVersionType.Fiskaly)
+                    EvrovanWpfMsgBox.Show("Kasse", "KassenSichV wird aktiviert", "Die Kassensicherungsverordnung ist ab heute verpflichtend und wird nun aktiviert.", "KassenSichV wird aktiviert", "OK")
+                    GlobalVar.UpdateTSSVersion(GlobaleVariablen.TssVersionType.TssVersionV2)
                     VorgabenVerwalten.globalVorgaben.KassenSichV_Aktiv = True
                 End If
 
@@ -633,16 +635,16 @@ Partial Public Class clsUiKasseMain
 
                 If Not IsNothing(objTss) AndAlso objTss.Id.ToString <> "" Then
                     If GlobalVar.Fiskaly_TssID <> objTss.Id.ToString Then
-                        Logging.Anlegen("Fehler beim erstellen der GUID. GlobalVar passt nicht zur Rückmeldung!", Logging.LibrasModul.POS, Logging.Wichtigkeit.Fehler)
+                        Logging.Alert(Logging.LibrasModul.POS, "Fehler beim erstellen der GUID. GlobalVar passt nicht zur Rückmeldung!")
                     Else
                         ' Vorgaben neu lesen.
                         VorgabenVerwalten.globalVorgabenNachlesen()
-                        EvrovanWpfMsgBox.Show(NameOf(clsUiKasseMain), "TSE Aktivierung", String.Format("Die KassenSicherungverordnung wurde erfolgreich aktiviert. TSE Version ist {0}", objTss.Version), "TSE Aktivierung")
-                        Logging.Anlegen(String.Format("KassenSichV - TssID wurde abgerufen und gespeichert! TSE-ID={0} - TSE-Version={1}", objTss.Id, objTss.Version), Logging.LibrasModul.POS, Logging.Wichtigkeit.Info)
+                        EvrovanWpfMsgBox.Show(NameOf(clsUiKasseMain), "TSE Aktivierung", String.Format("Die KassenSicherungverordnung wurde erfolgreich aktiviert. TSE Version ist {0}", objTss.Version), "TSE Aktivierung", "OK")
+                        Logging.Info(Logging.LibrasModul.POS, String.Format("KassenSichV - TssID wurde abgerufen und gespeichert! TSE-ID={0} - TSE-Version={1}", objTss.Id, objTss.Version))
                     End If
 
                 Else
-                    Logging.Anlegen("Es wurde keine TSS beim erstellen zurückgegeben. Connector nicht nutzbar!", Logging.LibrasModul.POS, Logging.Wichtigkeit.Fehler)
+                    Logging.Alert(Logging.LibrasModul.POS, "Es wurde keine TSS beim erstellen zurückgegeben. Connector nicht nutzbar!")
                 End If
             Else
                 '' Gucken ob in FiskalySignatureValues vorhanden - 

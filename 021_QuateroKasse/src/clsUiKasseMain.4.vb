@@ -44,7 +44,7 @@ Partial Public Class clsUiKasseMain
 		If Not SperrDatei Is Nothing Then
 
 			' A False from CheckSemaphore counts as a closing in progress.
-			If Not SperrDatei.CheckSemaphore Then AbschlussInProgress = True
+			If Not SperrDatei.CheckSemaphore("", False, "") Then AbschlussInProgress = True
 		End If
 	End Function
 	Private Sub KasseWährendAbschlussFreigeben()
@@ -117,7 +117,7 @@ Partial Public Class clsUiKasseMain
 								If EvrovanWpfMsgBox.ShowSimple("Vorbereitung Mwst-Wechsel: Anzahlungen jetzt ausbuchen. " & vbNewLine &
 															"WICHTIG - Diese Funktion darf nur an einer Kasse, am Ende des Tages und direkt vor dem Abschluss ausgeführt werden",
 															"Änderung der Mwst-Sätze",
-															"JA - Anzahlungen ausbuchen", "Nein - ich bin noch nicht soweit", EvrovanWpfMsgBox.FocusedButton.No) = MessageBoxResult.Yes Then
+															"JA - Anzahlungen ausbuchen", "Nein - ich bin noch nicht soweit", EvrovanWpfMsgBox.FocusedButton.Button2) = MessageBoxResult.Yes Then
 									Dim aktAnzahlung As New clsDaten_Anzahlungen
 									aktAnzahlung.KassenNr = KassenNr
 
@@ -161,7 +161,7 @@ Partial Public Class clsUiKasseMain
 		If VorgabenVerwalten.globalVorgaben.Is_Dalberel_Kasse Then
 			Form_Abschluss = New Abschluss_Dalberel
 		Else
-			Form_Abschluss = New Abschluss
+			Form_Abschluss = New Abschluss_Dalberel
 		End If
 
 		If VorgabenVerwalten.globalVorgaben().KassenSichV_Aktiv = True Then
@@ -185,13 +185,13 @@ Partial Public Class clsUiKasseMain
 												Dim IstStorniert = UtilBool.NZ(dt.Rows(0).Item("Storniert"))
 												If IstStorniert = True Then
 													'zombie Transaction rettungsWurf: Bei Storno: Cancel, Sonst: Finish
-													KassenSichV.getClient().UpdateTransaction(KassenNr, CInt(BelegNr), oneTra.Id, GlobalVar.Fiskaly_TssID, BelleTra.POS.FiskalyConnector.FiskalyClient.ActionType.CANCEL)
+													KassenSichV.getClient().UpdateTransaction(KassenNr, CInt(BelegNr), oneTra.Id, GlobalVar.Fiskaly_TssID, BelleTra.POS.FiskalyConnector.FiskalyClient.ActionType.cancelation)
 												Else
-													KassenSichV.getClient().UpdateTransaction(KassenNr, CInt(BelegNr), oneTra.Id, GlobalVar.Fiskaly_TssID, BelleTra.POS.FiskalyConnector.FiskalyClient.ActionType.FINISH)
+													KassenSichV.getClient().UpdateTransaction(KassenNr, CInt(BelegNr), oneTra.Id, GlobalVar.Fiskaly_TssID, BelleTra.POS.FiskalyConnector.FiskalyClient.ActionType.finished)
 												End If
 											Else
 												'Der Beleg ist noch gar nicht eingetragen also Process
-												KassenSichV.getClient().UpdateTransaction(KassenNr, 0, oneTra.Id, GlobalVar.Fiskaly_TssID, BelleTra.POS.FiskalyConnector.FiskalyClient.ActionType.PROCESS)
+												KassenSichV.getClient().UpdateTransaction(KassenNr, 0, oneTra.Id, GlobalVar.Fiskaly_TssID, BelleTra.POS.FiskalyConnector.FiskalyClient.ActionType.active)
 											End If
 										End If
 									End If
@@ -342,11 +342,7 @@ Partial Public Class clsUiKasseMain
 			' The success message and the TSE upgrade run only when not called at start.
 			If NichtBeimStart Then
 				If AllesOKMeldungAnzeigen Then
-					EvrovanWpfMsgBox.Show(Titel:="",
-									   Caption:="",
-									   Bemerkung:="Es wurde für alle Belege ein Abschluss erzeugt",
-									   HeaderText:="Perfekt",
-									   Button1Caption:="OK")
+					EvrovanWpfMsgBox.Show("clsUiKasseMain", "Perfekt", "Es wurde für alle Belege ein Abschluss erzeugt", "Perfekt", "OK")
 
 					If VorgabenVerwalten.globalVorgaben().KassenSichV_Aktiv = True Then
 						If GlobalVar.Fiskaly_TssVersion = GlobaleVariablen.TssVersionType.TssVersionV1 Then
@@ -380,17 +376,9 @@ Partial Public Class clsUiKasseMain
 				Else
 					If VorgabenVerwalten.globalVorgaben().GoBD_Daten_Reorg_Fix_Wurde_gestartet = False Then
 						'Finale Bereinigung bei ersten Systemstart nach Update
-						EvrovanWpfMsgBox.Show(Titel:="",
-						   Caption:="",
-						   Bemerkung:="Die Kassendaten werden kurz auf Inkonsistenzen geprüft - Vorgang dauert nur einen Moment",
-						   HeaderText:="Sicherheitscheck",
-						   Button1Caption:="OK")
+						EvrovanWpfMsgBox.Show("clsUiKasseMain", "Sicherheitscheck", "Die Kassendaten werden kurz auf Inkonsistenzen geprüft - Vorgang dauert nur einen Moment", "Sicherheitscheck", "OK")
 						If GoBD_Reorg_Fix() Then
-							EvrovanWpfMsgBox.Show(Titel:="",
-											   Caption:="",
-											   Bemerkung:="Die Kassendaten sind konsistent - alles in Ordnung",
-											   HeaderText:="Perfekt",
-											   Button1Caption:="OK")
+							EvrovanWpfMsgBox.Show("clsUiKasseMain", "Perfekt", "Die Kassendaten sind konsistent - alles in Ordnung", "Perfekt", "OK")
 						Else
 							MsgBox("Bitte beim Support melden - Kasssendaten müssen manuel geprüft werden")
 						End If
@@ -506,7 +494,7 @@ Partial Public Class clsUiKasseMain
 					' UI messages are processed before and after the blocking 2-second pause. A
 					' new receipt opens automatically only on the own terminal.
 					App.AccessDoEvents()
-					Threading.Thread.Sleep(2000)
+					System.Threading.Thread.Sleep(2000)
 					App.AccessDoEvents()
 					ExecNeuerVorgang()
 				End If

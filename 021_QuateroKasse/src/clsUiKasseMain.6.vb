@@ -40,14 +40,14 @@ Partial Public Class clsUiKasseMain
             ' Reservations found for the article are handled only when working without pickup
             ' slips and the caller did not suppress the search.
             If VorgabenVerwalten.globalVorgaben().ArbeitenOhneAbholschein AndAlso Not KeineSucheNachReservierung AndAlso ArtikelHandling.objColGefundeneReservierungen IsNot Nothing AndAlso ArtikelHandling.objColGefundeneReservierungen.Count > 0 Then
-                If ArtikelHandling.ArtikelKommtVonOrt = ArtikelSatz_DORDEREL.eArtikelKommtVonOrt.Reservierung Then
+                If ArtikelHandling.ArtikelKommtVonOrt = ArtikelSatz_DORDEREL.eArtikelKommtVonOrt.NurEinReservierungsArtikel Then
                     If ArtikelHandling.objColGefundeneReservierungen IsNot Nothing AndAlso ArtikelHandling.objColGefundeneReservierungen.Count > 0 Then
                         ' The "R" prefix makes KundenReservierungEinfügen use the number unchanged
                         ' instead of adding "R0".
                         SuchBegriff = "R" & ArtikelHandling.objColGefundeneReservierungen(0).ReservierungsNummer
                         KundenReservierungEinfügen()
                     End If
-                ElseIf ArtikelHandling.ArtikelKommtVonOrt = ArtikelSatz_DORDEREL.eArtikelKommtVonOrt.AL_Anzeige Or ArtikelHandling.ArtikelKommtVonOrt = ArtikelSatz_DORDEREL.eArtikelKommtVonOrt.ArtikelSuchen Then
+                ElseIf ArtikelHandling.ArtikelKommtVonOrt = ArtikelSatz_DORDEREL.eArtikelKommtVonOrt.LagerUndReserVierungsArtikel Or ArtikelHandling.ArtikelKommtVonOrt = ArtikelSatz_DORDEREL.eArtikelKommtVonOrt.NurMehrereReservierungsArtikel Then
                     ' The positions and function buttons stay disabled until the cashier picks a
                     ' location in the selection panel.
                     objReservierungsAuswahl_OhneAbholschein = Nothing
@@ -158,7 +158,7 @@ Partial Public Class clsUiKasseMain
                     If Reservierungsdaten.ArtikelID > 0 Then
                         'Bei einem Bundle alle Bundleartikel mit der gleichen BundleNr anhängen
                         Dim objArtikel As BelleTra.Artikel.Allgemein.ArtikelBase
-                        objArtikel = New BelleTra.Artikel.Allgemein.ArtikelBase(Reservierungsdaten.ArtikelID, BelleTra.Artikel.Allgemein.EingrenzungSuche.NachID)
+                        objArtikel = New BelleTra.Artikel.Allgemein.ArtikelBase(Reservierungsdaten.ArtikelID, BelleTra.Artikel.Allgemein.EingrenzungSuche.ArtikelIdent)
                         objArtikel.Nachlesen()
                         Reservierungsdaten.ArtikelNummer = objArtikel.Artikelnummer
                         ' A bundle with more than one part gets one receipt line per part. The
@@ -397,7 +397,7 @@ Partial Public Class clsUiKasseMain
             End If
             If objBelegeDaten.Rows(0).AdrNummer > 0 Then
                 'Rabatt aus Kunden-Record
-                Dim objAdresse As New Adresse(objBelegeDaten.Rows(0).AdrNummer, CType(objBelegeDaten.Rows(0).AdrGruppe, AdrGruppe), EingrenzungSuche.NachKundennummer)
+                Dim objAdresse As New Adresse(objBelegeDaten.Rows(0).AdrNummer, CType(objBelegeDaten.Rows(0).AdrGruppe, AdrGruppe), EingrenzungSuche.Keine)
                 objAdresse.Nachlesen()
                 ' A discount of 0 on the address leaves the current KundenRabatt in place.
                 If objAdresse.Rabatt > 0 Then

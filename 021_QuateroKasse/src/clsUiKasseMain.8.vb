@@ -201,7 +201,7 @@ Partial Public Class clsUiKasseMain
                 ' AddressOf binds to the obj_KasseMain_MenüAufrufe instance present on first
                 ' read. That object must exist by then, and replacing it later does not
                 ' redirect an already cached command.
-                Me.cmdArtikelSuche = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecArtikelSuche)
+                Me.cmdArtikelSuche = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecDoArtikelSuche)
             End If
             Return cmdArtikelSuche
         End Get
@@ -210,7 +210,7 @@ Partial Public Class clsUiKasseMain
     Public ReadOnly Property doArtikelStart As ICommand
         Get
             If cmdArtikelStart Is Nothing Then
-                Me.cmdArtikelStart = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecArtikelStart)
+                Me.cmdArtikelStart = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecDoArtikelStart)
             End If
             Return cmdArtikelStart
         End Get
@@ -219,7 +219,7 @@ Partial Public Class clsUiKasseMain
     Public ReadOnly Property doAbschluss As ICommand
         Get
             If cmdAbschluss Is Nothing Then
-                Me.cmdAbschluss = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecAbschluss)
+                Me.cmdAbschluss = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecDoAbschluss)
             End If
             Return cmdAbschluss
         End Get
@@ -228,7 +228,7 @@ Partial Public Class clsUiKasseMain
     Public ReadOnly Property doListeBelegeDrucken As ICommand
         Get
             If cmdListeBelegeDrucken Is Nothing Then
-                Me.cmdListeBelegeDrucken = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecListeBelegeDrucken)
+                Me.cmdListeBelegeDrucken = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecDoListeBelegeDrucken)
             End If
             Return cmdListeBelegeDrucken
         End Get
@@ -237,7 +237,7 @@ Partial Public Class clsUiKasseMain
     Public ReadOnly Property doBelegeDrucken As ICommand
         Get
             If cmdBelegeDrucken Is Nothing Then
-                Me.cmdBelegeDrucken = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecBelegeDrucken)
+                Me.cmdBelegeDrucken = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecDoBelegeDrucken)
             End If
             Return cmdBelegeDrucken
         End Get
@@ -246,7 +246,7 @@ Partial Public Class clsUiKasseMain
     Public ReadOnly Property doAuszahlung As ICommand
         Get
             If cmdAuszahlung Is Nothing Then
-                Me.cmdAuszahlung = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecAuszahlung)
+                Me.cmdAuszahlung = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecDoAuszahlung)
             End If
             Return cmdAuszahlung
         End Get
@@ -255,7 +255,7 @@ Partial Public Class clsUiKasseMain
     Public ReadOnly Property doEinzahlung As ICommand
         Get
             If cmdEinzahlung Is Nothing Then
-                Me.cmdEinzahlung = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecEinzahlung)
+                Me.cmdEinzahlung = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecDoEinzahlung)
             End If
             Return cmdEinzahlung
         End Get
@@ -264,7 +264,7 @@ Partial Public Class clsUiKasseMain
     Public ReadOnly Property doBonRueckgabe As ICommand
         Get
             If cmdBelegRueckgabe Is Nothing Then
-                Me.cmdBelegRueckgabe = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecBonRueckgabe)
+                Me.cmdBelegRueckgabe = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecDoBelegRueckgabe)
             End If
             Return cmdBelegRueckgabe
         End Get
@@ -273,7 +273,7 @@ Partial Public Class clsUiKasseMain
     Public ReadOnly Property doBelegStorno As ICommand
         Get
             If cmdBelegStorno Is Nothing Then
-                Me.cmdBelegStorno = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecBelegStorno)
+                Me.cmdBelegStorno = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecDoBelegStorno)
             End If
             Return cmdBelegStorno
         End Get
@@ -282,7 +282,7 @@ Partial Public Class clsUiKasseMain
     Public ReadOnly Property doBelegeAddieren As ICommand
         Get
             If cmddoBelegeAddieren Is Nothing Then
-                Me.cmddoBelegeAddieren = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecBelegeAddieren)
+                Me.cmddoBelegeAddieren = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecDoBelegeAddieren)
             End If
             Return cmddoBelegeAddieren
         End Get
@@ -309,7 +309,7 @@ Partial Public Class clsUiKasseMain
     Public ReadOnly Property doKasseÜbersicht As ICommand
         Get
             If cmdKasseÜbersicht Is Nothing Then
-                Me.cmdKasseÜbersicht = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecKasseÜbersicht)
+                Me.cmdKasseÜbersicht = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecdoKasseÜbersicht)
             End If
             Return cmdKasseÜbersicht
         End Get
@@ -318,7 +318,7 @@ Partial Public Class clsUiKasseMain
     Public ReadOnly Property doKasseÖffnen As ICommand
         Get
             If cmdKasseÖffnen Is Nothing Then
-                Me.cmdKasseÖffnen = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecKasseÖffnen)
+                Me.cmdKasseÖffnen = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecDoKasseÖffnen)
             End If
             Return cmdKasseÖffnen
         End Get
@@ -327,7 +327,7 @@ Partial Public Class clsUiKasseMain
     Public ReadOnly Property doZahlartÄndern As ICommand
         Get
             If cmdZahlArtÄndern Is Nothing Then
-                Me.cmdZahlArtÄndern = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecZahlartÄndern)
+                Me.cmdZahlArtÄndern = New UiDelegateCommand(AddressOf obj_KasseMain_MenüAufrufe.ExecDoZahlArtÄndern)
             End If
             Return cmdZahlArtÄndern
         End Get
@@ -413,7 +413,7 @@ Partial Public Class clsUiKasseMain
 
     Private Sub DatenStandOrtZuweisen()
         ' Integrated mode skips this setup entirely.
-        If Not (ProgrammModus.ProgrammNetModus = ProgrammNetModusTyp.Integriert) Then
+        If Not (Quatero.Basis.App.ProgrammModus.ProgrammNetModus = ProgrammNetModusTyp.Integriert) Then
             Dim Init As ProgInit = New ProgInit(Environment.GetCommandLineArgs())
             ' An empty company setting is filled before Init runs.
             If IsStringLeer(Init.RegistryFirma) Then
@@ -422,7 +422,7 @@ Partial Public Class clsUiKasseMain
             Init.Init()
             ' The same connection string, read after Init, goes to all three data layers.
             LiBraS.Artikel.Datenzugriff.clsDBConnect.ConnectString = SqlConnect.GetConnectionString()
-            Belletra.Basis.Datenzugriff.SetConnectionString(SqlConnect.GetConnectionString())
+            Belletra.Basis.ObjectHandler.Ressources.SQLConnection.ConnectionString = SqlConnect.GetConnectionString()
             KasseConnect.SetDBConnectString(SqlConnect.GetConnectionString())
         End If
     End Sub

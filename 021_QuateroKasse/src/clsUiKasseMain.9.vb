@@ -515,7 +515,7 @@ Partial Public Class clsUiKasseMain
 
                         ' The article dialog is modal, so the price is read back only after it has
                         ' closed and any edits are stored.
-                        BelleTra.Artikel.ArtikelConnect.ShowArtikelModal(m_HautpForm.AktArtikelIdent)
+                        Call New Quatero.Basis.Datentypen.ClassLoader("BelleTra.Artikel", "", "BelleTra.Artikel.ArtikelConnect").GetLoadType().InvokeMember("ShowArtikelModal", Reflection.BindingFlags.InvokeMethod Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static, Nothing, Nothing, {CLng(m_HautpForm.AktArtikelIdent)})
 
                         Dim objArtikel4BIT As New Daten.clsArtikelHandling_DORDEREL(m_HautpForm.AktArtikelIdent)
 

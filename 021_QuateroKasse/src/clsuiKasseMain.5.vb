@@ -293,7 +293,7 @@ Partial Public Class clsUiKasseMain
 
                 KassenTitelSetzen("Neu-003")
                 objBelegeDaten.KassenNr = KassenNr : objBelegeDaten.Kassierer = KassiererNr
-                BelegNr = objBelegeDaten.Neu(Date.MinValue, clsDaten_Vorgänge.eVorgangsArt.Kassenbeleg, 0)
+                BelegNr = objBelegeDaten.Neu(Date.MinValue, clsDaten_Vorgänge.eVorgangsArt.Artikel, 0)
                 ' 0 means the receipt could not be created, so the till is reset and no sale
                 ' starts.
                 If BelegNr = 0 Then
@@ -350,7 +350,7 @@ Partial Public Class clsUiKasseMain
         If meldungAbschuß > 0 And meldungOffen = 0 Then
             If EvrovanWpfMsgBox.Show("clsUiKasseMain", "BelegNachAbschluss",
                                   String.Format("Achtung. Es wurde heute bereits ein Abschluss gemacht.{0}Ein weiterer Beleg erfordert einen neuen Abschluss.{1}Wirklich einen neuen Beleg erstellen?", vbCrLf, vbCrLf),
-                                   "Neue Beleg trotz Abschluss", "Neuen Beleg erstellen", "Keinen neuen Beleg erstellen", EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.KeineSpeichermöglichkeit, EvrovanWpfMsgBox.FocusedButton.Button_No) = MessageBoxResult.Yes Then
+                                   "Neue Beleg trotz Abschluss", "Neuen Beleg erstellen", "Keinen neuen Beleg erstellen", EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.KeineSpeichermöglichkeit, EvrovanWpfMsgBox.FocusedButton.Button2) = MessageBoxResult.Yes Then
                 Belletra.Basis.Logging.Info(Belletra.Basis.Logging.LibrasModul.POS, "Neuer Beleg obwohl bereits ein Abschluss gemacht worden ist. Meldung ob ein neuer Beleg aufgemacht werden soll und somit ein neuer Abschluss notwendig ist wurde vom Kunden mit 'neuen Beleg erstellen' bestätigt ")
                 Return True
             End If

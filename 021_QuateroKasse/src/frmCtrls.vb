@@ -25,7 +25,7 @@ Public Class frmCtrls
             End If
 
             If Not VorgabenVerwalten.globalVorgaben.objKassenFenster Is Nothing Then
-                My.Application.Dispatcher.Invoke(Sub()
+                System.Windows.Application.Current.Dispatcher.Invoke(Sub()
 
                                                      ' Invoke runs synchronously on the application's UI
                                                      ' thread, so the handle is set before the show and
@@ -74,14 +74,14 @@ Public Class frmCtrls
 
             Else
 
-                If TryCast(VorgabenVerwalten.globalVorgaben.objAbschlussFenster, Abschluss).WindowState = System.Windows.WindowState.Maximized Then
+                If TryCast(VorgabenVerwalten.globalVorgaben.objAbschlussFenster, Abschluss_Dalberel).WindowState = System.Windows.WindowState.Maximized Then
                     isMaximized = True
                 End If
 
             End If
 
             If Not VorgabenVerwalten.globalVorgaben.objAbschlussFenster Is Nothing Then
-                My.Application.Dispatcher.Invoke(Sub()
+                System.Windows.Application.Current.Dispatcher.Invoke(Sub()
 
                                                      hWndBasis = New WindowInteropHelper(VorgabenVerwalten.globalVorgaben.objAbschlussFenster).Handle
 
@@ -98,7 +98,7 @@ Public Class frmCtrls
                 If VorgabenVerwalten.globalVorgaben.Is_Dalberel_Kasse Then
                     TryCast(VorgabenVerwalten.globalVorgaben.objAbschlussFenster, Abschluss_Dalberel).WindowState = System.Windows.WindowState.Maximized
                 Else
-                    TryCast(VorgabenVerwalten.globalVorgaben.objAbschlussFenster, Abschluss).WindowState = System.Windows.WindowState.Maximized
+                    TryCast(VorgabenVerwalten.globalVorgaben.objAbschlussFenster, Abschluss_Dalberel).WindowState = System.Windows.WindowState.Maximized
                 End If
             End If
 

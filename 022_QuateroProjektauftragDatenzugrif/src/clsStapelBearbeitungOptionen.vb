@@ -47,6 +47,8 @@ Public Class clsStapelBearbeitungOptionen
         AB_GS_LS_Zusammenstellen = 2048
         AB_GS_LS_ZusammenstellenLautAufmass = 4096
         PositionenInArtikelstamm = 8192
+        ' The kinds that change positions and can be combined.
+        AlleBearbeitbaren = Zuschlaggruppe Or Multi Or ZuAbschlagAufEK Or ZuAbschlagAufLohnminuten Or LohnProMinute Or Preispflege Or Textpflege Or PositionsTyp
     End Enum
 
 #End Region

@@ -135,7 +135,7 @@ Public Class AccessAufrufe
 
         ' REB assigns positions by OZ, so duplicate OZs are checked first. lstPos receives the
         ' positions that share an OZ, so the dialog can list them.
-        If Datenzugriff.evrovanProjektauftrag.AB_OZEindeutig(Basis.Datenbank.SqlConnect.GetSqlCon, AuftragNr, "", Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.Auftrag, lstPos) = False Then
+        If Datenzugriff.evrovanProjektauftrag.AB_OZEindeutig(Basis.Datenbank.SqlConnect.GetSqlCon, AuftragNr, "", Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.StatusAuftragBestätigung, lstPos) = False Then
             Dim ctrlPositionen As New PositionenKurzAnzeige
             ctrlPositionen.DataContext = lstPos
             ' Anything but Yes cancels the import before the file dialog opens. The two delegates
@@ -201,7 +201,7 @@ Public Class AccessAufrufe
 
         ' Duplicate OZs do not abort here. A non-Nothing ctrlPositionen later forces the warning
         ' dialog.
-        If Datenzugriff.evrovanProjektauftrag.AB_OZEindeutig(Basis.Datenbank.SqlConnect.GetSqlCon, AuftragNr, "", Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.Auftrag, lstPos) = False Then
+        If Datenzugriff.evrovanProjektauftrag.AB_OZEindeutig(Basis.Datenbank.SqlConnect.GetSqlCon, AuftragNr, "", Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.StatusAuftragBestätigung, lstPos) = False Then
             ctrlPositionen = New PositionenKurzAnzeige
             ctrlPositionen.DataContext = lstPos
         End If
@@ -323,7 +323,7 @@ Public Class AccessAufrufe
             .AuftragNr = AuftragNr
             ' The blank sheet always uses order status Auftrag with an empty SonstKey and no sheet
             ' range.
-            .AuftragStatus = Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.Auftrag
+            .AuftragStatus = Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.StatusAuftragBestätigung
             .SonstKey = ""
             .VonLfdNummer = VonLfdNummer
             .BisLfdNummer = BisLfdNummer

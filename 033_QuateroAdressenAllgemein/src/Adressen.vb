@@ -69,6 +69,7 @@ Public Enum AdrGruppe
     Alle = -1
     NichtVorhanden = 0
     Kunde = 1
+    Lieferant = 3
     Personal = 4
 End Enum
 

@@ -73,7 +73,7 @@ Public Class MareonAuftrag
 	Dim m_AuftragsInfo As String
 	Dim m_PN As String
 	Dim m_VorgangsNr As String	'Quatero
-	Private m_AuftragDetails As Warenkorb
+	Private m_AuftragDetails As WarenkorbXML.Warenkorb
 
 	Public Sub New()
 	End Sub
@@ -180,12 +180,12 @@ Public Class MareonAuftrag
 		Return ""
 	End Function
 
-	Public Function GetAuftragDetails() As Warenkorb
+	Public Function GetAuftragDetails() As WarenkorbXML.Warenkorb
 		Dim mc As MareonConnect = MareonConnect.Create
 		GetAuftragDetails = mc.GetAuftragDetails(Me)
 	End Function
 
-	Public Function GetRechnung() As Warenkorb
+	Public Function GetRechnung() As WarenkorbXML.Warenkorb
 		Dim mc As MareonConnect = MareonConnect.Create
 		GetRechnung = mc.GetRechnung(Me)
 	End Function
@@ -990,11 +990,11 @@ Public Class MareonAuftrag
 		End Set
 	End Property
 
-	Public Property AuftragDetails() As Warenkorb
+	Public Property AuftragDetails() As WarenkorbXML.Warenkorb
 		Get
 			Return m_AuftragDetails
 		End Get
-		Set(ByVal value As Warenkorb)
+		Set(ByVal value As WarenkorbXML.Warenkorb)
 			m_AuftragDetails = value
 		End Set
 	End Property

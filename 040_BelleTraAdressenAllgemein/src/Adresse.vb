@@ -88,6 +88,16 @@ Public Class Adresse
     Public Property VK_Preisgruppe As Integer
     Public Property Kunde_Preisbasis_Lieferant As Integer
     Public Property BarsortimentProfilEnum As Belletra.Basis.AdressEnums.eBarsortimentProfil
+    ''' <summary>
+    ''' The cash desk's customer data: discount (a fraction, 0.05 = 5 %), credit on the customer
+    ''' account, invoice instead of receipt, and how the receipt is handed out
+    ''' (Quatero.Kasse.Daten.Vorgabewerte.BonAusgabeArtKunde). Nachlesen reads them, Speichern
+    ''' writes the last two.
+    ''' </summary>
+    Public Property Rabatt As Double
+    Public Property AktuellesGuthaben As Double
+    Public Property Auto_RechnungsErstellung As Boolean
+    Public Property BonAusgabe As Integer
 
     ''' <summary>The columns Nachlesen reads and Speichern writes, paired with their properties.</summary>
     Private Shared ReadOnly Felder As String() = {"SuchName", "Anrede", "Anrede_Titel", "Name1", "Name2", "Name3", "Strasse", "PLZ", "Ort", "Land",
@@ -130,6 +140,10 @@ Public Class Adresse
         VK_Preisgruppe = UtilInt.NZ(Spalte("VKPreisgruppe"))
         Kunde_Preisbasis_Lieferant = UtilInt.NZ(Spalte("Kunde_Preisbasis_Lieferant"))
         BarsortimentProfilEnum = UtilInt.NZ(Spalte("BarsortimentProfil"))
+        Rabatt = UtilDouble.NZ(Spalte("Rabatt"))
+        AktuellesGuthaben = UtilDouble.NZ(Spalte("AktuellesGuthaben"))
+        Auto_RechnungsErstellung = UtilBool.NZ(Spalte("Auto_RechnungsErstellung"))
+        BonAusgabe = UtilInt.NZ(Spalte("BonAusgabe"))
         Datengeladen = True
     End Sub
 
@@ -141,10 +155,43 @@ Public Class Adresse
             Sets.Add("[" & Felder(i) & "]=@p" & i)
             cmd.Parameters.AddWithValue("@p" & i, Wert(Felder(i)))
         Next
+        Sets.Add("[Auto_RechnungsErstellung]=@AutoRg") : cmd.Parameters.AddWithValue("@AutoRg", Auto_RechnungsErstellung)
+        Sets.Add("[BonAusgabe]=@BonAusgabe") : cmd.Parameters.AddWithValue("@BonAusgabe", BonAusgabe)
         cmd.CommandText = "UPDATE Adressen SET " & String.Join(", ", Sets) & ", Letzte_Änderung=GETDATE() WHERE Nummer=@Nummer AND Gruppe=@Gruppe"
         cmd.Parameters.AddWithValue("@Nummer", m_Nummer)
         cmd.Parameters.AddWithValue("@Gruppe", CInt(m_Gruppe))
         Return cmd.ExecuteNonQuery() > 0
+    End Function
+
+    ''' <summary>
+    ''' One address of the group picked in the address screens' search dialog (BelleTra.Adressen,
+    ''' loaded as AdrConnect loads its screens), read in; Nothing when none was picked.
+    ''' </summary>
+    Public Shared Function Suchen(Gruppe As AdrGruppe) As Adresse
+        Dim Typ As Type = New Quatero.Basis.Datentypen.ClassLoader("BelleTra.Adressen, Version=1.0.0.0, Culture=neutral, PublicKeyToken=0dd7bcc04dae9d94", "C:\belletra.net\DLLs-Elrazo\BelleTra.Adressen.dll", "BelleTra.Adressen.Adresse").GetLoadType()
+        If Typ Is Nothing Then Return Nothing
+        Dim Gefunden = TryCast(Typ.InvokeMember("Suchen", Reflection.BindingFlags.InvokeMethod Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static, Nothing, Nothing, {Gruppe, ""}), Adresse)
+        If Gefunden IsNot Nothing Then Gefunden.Nachlesen()
+        Return Gefunden
+    End Function
+
+    ''' <summary>
+    ''' Asks for a new customer card number and returns it; the old one when the entry is empty or
+    ''' the number already belongs to another address of the group.
+    ''' </summary>
+    Public Function KartenNummerÄndern(AlteNummer As String, Nummer As Integer, Gruppe As AdrGruppe) As String
+        Dim Neu As String = Quatero.Basis.Forms.EvrovanEingabeBox.Show("Neue Kundenkartennummer", "Kundenkarte ändern", AlteNummer)
+        If UtilString.IsStringLeer(Neu) OrElse Neu = AlteNummer Then Return AlteNummer
+        Dim cmd As SqlCommand = AdrConnect.SqlConnector.CreateSqlCommand
+        cmd.CommandText = "SELECT COUNT(*) FROM Adressen WHERE KundenKartenNr=@Karte AND Gruppe=@Gruppe AND Nummer<>@Nummer"
+        cmd.Parameters.AddWithValue("@Karte", Neu)
+        cmd.Parameters.AddWithValue("@Gruppe", CInt(Gruppe))
+        cmd.Parameters.AddWithValue("@Nummer", Nummer)
+        If UtilInt.NZ(cmd.ExecuteScalar()) > 0 Then
+            MsgBox("Die Kartennummer " & Neu & " ist bereits vergeben.", MsgBoxStyle.Exclamation)
+            Return AlteNummer
+        End If
+        Return Neu
     End Function
 
     ''' <summary>

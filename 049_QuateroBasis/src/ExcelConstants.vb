@@ -5,7 +5,7 @@ Public Class ExcelConFeldFormat
     Private m_FeldName, m_FormatString As String
     Private m_FormatType As Datentypen.UtilDatentyp
 
-    Sub New(ByVal nFeldName As String, ByVal nFormatString As String, ByVal nFormatType As Datentypen.UtilDatentyp)
+    Sub New(ByVal nFeldName As String, Optional ByVal nFormatString As String = "", Optional ByVal nFormatType As Datentypen.UtilDatentyp = Datentypen.UtilDatentyp.TypString)
         m_FeldName = nFeldName
         m_FormatString = nFormatString
         m_FormatType = nFormatType

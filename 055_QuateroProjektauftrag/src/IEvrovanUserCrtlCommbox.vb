@@ -2,6 +2,7 @@
 ''' Contract for a control shown inside a drop-down combo.
 ''' </summary>
 Public Interface IEvrovanUserCtrlCombo
+    Inherits Quatero.Controls.IEvrovanComboJustInTimeChildControl
     'Display Methoden
     Sub SetDesignUserInterface()
     Property CloseComboBoxDelegate() As CloseComboBoxHandler

@@ -140,7 +140,7 @@ Public Class ctlVonBisEingrenzung
             ArtEingrenzung.Items.Add(Value)
         End If
         If BeginntMit = True Then
-            Value = GetVergleichartText(evrovanSearchFeldVergleich.BeginntMit)
+            Value = GetVergleichartText(evrovanSearchFeldVergleich.FängtAnMit)
             ArtEingrenzung.Items.Add(Value)
         End If
         If EndetMit = True Then
@@ -391,7 +391,7 @@ Public Class ctlVonBisEingrenzung
             Case "von bis"
                 Return evrovanSearchFeldVergleich.GrößerGleich
             Case "beginnt mit"
-                Return evrovanSearchFeldVergleich.BeginntMit
+                Return evrovanSearchFeldVergleich.FängtAnMit
             Case "endet mit"
                 Return evrovanSearchFeldVergleich.EndetMit
             Case "entspricht"
@@ -435,7 +435,7 @@ Public Class ctlVonBisEingrenzung
                         If VonWert.Text <> "" Then
                             Return "ISNULL(" & strDBFeldName & ",'') LIKE '%" & Replace(VonWert.Text, "'", "''") & "' AND "
                         End If
-                    Case evrovanSearchFeldVergleich.BeginntMit
+                    Case evrovanSearchFeldVergleich.FängtAnMit
                         'BEGINNT MIT
                         If VonWert.Text <> "" Then
                             Return "ISNULL(" & strDBFeldName & ",'') LIKE '" & Replace(VonWert.Text, "'", "''") & "%' AND "
@@ -475,7 +475,7 @@ Public Class ctlVonBisEingrenzung
                         If VonWert.Text <> "" Then
                             Return "ISNULL(" & strDBFeldName & ",'') LIKE '%" & Replace(VonWert.Text, "'", "''") & "' AND "
                         End If
-                    Case evrovanSearchFeldVergleich.BeginntMit
+                    Case evrovanSearchFeldVergleich.FängtAnMit
                         'BEGINNT MIT
                         If VonWert.Text <> "" Then
                             Return "ISNULL(" & strDBFeldName & ",'') LIKE '" & Replace(VonWert.Text, "'", "''") & "%' AND "
@@ -515,7 +515,7 @@ Public Class ctlVonBisEingrenzung
                             If VonWert.Text <> "" Then
                                 Return "ISNULL(" & strDBFeldName & ",'') LIKE '%" & Replace(VonWert.Text, "'", "''") & "' AND "
                             End If
-                        Case evrovanSearchFeldVergleich.BeginntMit
+                        Case evrovanSearchFeldVergleich.FängtAnMit
                             'BEGINNT MIT
                             If VonWert.Text <> "" Then
                                 Return "ISNULL(" & strDBFeldName & ",'') LIKE '" & Replace(VonWert.Text, "'", "''") & "%' AND "
@@ -553,7 +553,7 @@ Public Class ctlVonBisEingrenzung
                             If VonWert.Text <> "" Then
                                 Return "CONVERT(varchar(10),ISNULL(" & strDBFeldName & ",''),104) LIKE '%" & Replace(VonWert.Text, "'", "''") & "' AND "
                             End If
-                        Case evrovanSearchFeldVergleich.BeginntMit
+                        Case evrovanSearchFeldVergleich.FängtAnMit
                             'BEGINNT MIT
                             If VonWert.Text <> "" Then
                                 Return "CONVERT(varchar(10),ISNULL(" & strDBFeldName & ",''),104) LIKE '" & Replace(VonWert.Text, "'", "''") & "%' AND "
@@ -583,7 +583,7 @@ Public Class ctlVonBisEingrenzung
                                 If VonWert.Text <> "" Then
                                     Return "CONVERT(varchar(10),ISNULL(" & strDBFeldName & ",''),104) LIKE '%" & Replace(VonWert.Text, "'", "''") & "' AND "
                                 End If
-                            Case evrovanSearchFeldVergleich.BeginntMit
+                            Case evrovanSearchFeldVergleich.FängtAnMit
                                 'BEGINNT MIT
                                 If VonWert.Text <> "" Then
                                     Return "CONVERT(varchar(10),ISNULL(" & strDBFeldName & ",''),104) LIKE '" & Replace(VonWert.Text, "'", "''") & "%' AND "

@@ -63,7 +63,7 @@ Public Class evrovanTreeView4Combo
 
         strStatusListe = SubGetGewählteStatus(Nodes)
         If Len(strStatusListe) > 2 Then
-            strRückgabe = Strings.Left(strStatusListe, Len(strStatusListe) - 2)
+            strRückgabe = Microsoft.VisualBasic.Strings.Left(strStatusListe, Len(strStatusListe) - 2)
         Else
             strRückgabe = ""
         End If
@@ -83,7 +83,7 @@ Public Class evrovanTreeView4Combo
                 ' A node with any checked descendant is shown as "Text (A, B)" whether or not it
                 ' is checked itself. Its own check then shows nowhere in the text.
                 If strSubData <> "" Then
-                    strRück = strRück & N(i).Text & " (" & Strings.Left(strSubData, Len(strSubData) - 2) & "), "
+                    strRück = strRück & N(i).Text & " (" & Microsoft.VisualBasic.Strings.Left(strSubData, Len(strSubData) - 2) & "), "
                 Else
                     If N(i).Checked Then
                         strRück = strRück & N(i).Text & ", "

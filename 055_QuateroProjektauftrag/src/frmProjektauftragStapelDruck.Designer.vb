@@ -95,7 +95,7 @@ Partial Class frmProjektauftragStapelDruck
         Me.VonBisDatum.DatenquelleVonWert = "SELECT Datum FROM Auftrag GROUP BY Datum ORDER BY Datum"
         Me.VonBisDatum.Datentyp = System.Data.SqlDbType.VarChar
         Me.VonBisDatum.DBFeldName = "Auftrag.Datum"
-        Me.VonBisDatum.DefaultVergleichArt = Quatero.Basis.Datenbank.evrovanSearchFeldVergleich.VonBis
+        Me.VonBisDatum.DefaultVergleichArt = Quatero.Basis.Datenbank.evrovanSearchFeldVergleich.GrößerGleich
         Me.VonBisDatum.DisplayMemberBisWert = "Datum"
         Me.VonBisDatum.DisplayMemberVonWert = "Datum"
         Me.VonBisDatum.LabelEingrenzung = "letztes Änderungsdatum"
@@ -293,7 +293,7 @@ Partial Class frmProjektauftragStapelDruck
         Me.VonBisProjektNr.DatenquelleVonWert = "SELECT AuftragNr FROM Auftrag ORDER BY AuftragNr"
         Me.VonBisProjektNr.Datentyp = System.Data.SqlDbType.VarChar
         Me.VonBisProjektNr.DBFeldName = "Auftrag.AuftragNr"
-        Me.VonBisProjektNr.DefaultVergleichArt = Quatero.Basis.Datenbank.evrovanSearchFeldVergleich.VonBis
+        Me.VonBisProjektNr.DefaultVergleichArt = Quatero.Basis.Datenbank.evrovanSearchFeldVergleich.GrößerGleich
         Me.VonBisProjektNr.DisplayMemberBisWert = "AuftragNr"
         Me.VonBisProjektNr.DisplayMemberVonWert = "AuftragNr"
         Me.VonBisProjektNr.LabelEingrenzung = "Projekt Nr"

@@ -15,8 +15,6 @@ Imports Quatero.Projektauftrag.Datenzugriff
 Partial Public Class frmProjektauftragSuchen
     Inherits Quatero.Basis.Forms.EvrovanForm
 
-    Private Property BeimLaden As Boolean
-
     ''' <summary>
     ''' Setting a non-empty key loads this user's saved filters from the registry under the key plus
     ''' a suffix. The date range is reset to 1995-01-01 through today every time. An empty key loads
@@ -229,7 +227,7 @@ Partial Public Class frmProjektauftragSuchen
 
             If Art = "P" Then
                 ' Only project orders are loaded and cached. Regie entries just clear the grid.
-                objColVorgangDetailsAktuelleArt = evrovanProjektauftrag.GetVorhandeneVorgangsarten(SqlConnect.GetSqlCon, VorgangNr, False)
+                objColVorgangDetailsAktuelleArt = Datenzugriff.evrovanProjektauftrag.GetVorhandeneVorgangsarten(SqlConnect.GetSqlCon, VorgangNr, False)
                 objColVorgangDetails.Add(objColVorgangDetailsAktuelleArt, Art & VorgangNr)
             ElseIf Art = "R" Then
                 AnzVorgangDetails.Rows.Clear()
@@ -239,24 +237,24 @@ Partial Public Class frmProjektauftragSuchen
         If blnOnLoadSuche = False And Not (objColVorgangDetailsAktuelleArt Is Nothing) Then
             strSart = ""
             AnzVorgangDetails.Rows.Clear()
-            For Each objVorgangArt As clsProjektauftragVorgangsart In objColVorgangDetailsAktuelleArt
-                Select Case DirectCast(objVorgangArt, clsProjektauftragVorgangsart).AuftragStatus
-                    Case evrovanProjektauftrag.TypAuftragStatus.Angebot
+            For Each objVorgangArt As Datenzugriff.clsProjektauftragVorgangsart In objColVorgangDetailsAktuelleArt
+                Select Case DirectCast(objVorgangArt, Datenzugriff.clsProjektauftragVorgangsart).AuftragStatus
+                    Case Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.StatusAngebot
                         strSart = "Angebot"
-                    Case evrovanProjektauftrag.TypAuftragStatus.Auftrag
+                    Case Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.StatusAuftragBestätigung
                         strSart = "Auftrag"
-                    Case evrovanProjektauftrag.TypAuftragStatus.Schlussrechnung
+                    Case Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.StatusSchlußRechnung
                         strSart = "Schlussrech."
-                    Case evrovanProjektauftrag.TypAuftragStatus.Gutschrift
+                    Case Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.StatusGutschrift
                         strSart = "Gutschrift"
-                    Case evrovanProjektauftrag.TypAuftragStatus.Teilrechnung
+                    Case Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.StatusLieferschein
                         strSart = "Liefers."
-                    Case evrovanProjektauftrag.TypAuftragStatus.Abschlagsrechnung
+                    Case Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.StatusAbschlagRechnung
                         strSart = "Abschlag"
                 End Select
-                AnzVorgangDetails.Rows.Add(New Object() {strSart, CType(objVorgangArt, clsProjektauftragVorgangsart).SonstKey, objVorgangArt.AnzeigeDruckdatum})
+                AnzVorgangDetails.Rows.Add(New Object() {strSart, CType(objVorgangArt, Datenzugriff.clsProjektauftragVorgangsart).SonstKey, objVorgangArt.AnzeigeDruckdatum})
                 Try
-                    AnzVorgangDetails.Rows(AnzVorgangDetails.Rows.Count - 1).Cells(0).ToolTipText = evrovanProjektauftrag.AB_GetStringFromStatus(CType(objVorgangArt, clsProjektauftragVorgangsart).AuftragStatus)
+                    AnzVorgangDetails.Rows(AnzVorgangDetails.Rows.Count - 1).Cells(0).ToolTipText = Datenzugriff.evrovanProjektauftrag.AB_GetStringFromStatus(CType(objVorgangArt, Datenzugriff.clsProjektauftragVorgangsart).AuftragStatus)
                 Catch exc As Exception
                 End Try
 
@@ -360,9 +358,9 @@ Partial Public Class frmProjektauftragSuchen
                 ' Left(..., Len - 4) drops the final " OR ". Dates go in as ODBC escapes {d
                 ' 'yyyy-MM-dd'}. A year of 1990 or earlier in either box skips the date filter.
                 Qry = "(" & Microsoft.VisualBasic.Left(Qry, Len(Qry) - 4) & ")" & " AND " & _
-                        "Datum >= {d '" & Format(CDate(VonDatumeingrenzung.Text), "yyyy-MM-dd") & _
+                        "Datum >= {d '" & Microsoft.VisualBasic.Format(CDate(VonDatumeingrenzung.Text), "yyyy-MM-dd") & _
                         "'} AND " & _
-                        "Datum <= {d '" & Format(CDate(BisDatumeingrenzung.Text), "yyyy-MM-dd") & "'}"
+                        "Datum <= {d '" & Microsoft.VisualBasic.Format(CDate(BisDatumeingrenzung.Text), "yyyy-MM-dd") & "'}"
             Else
                 Qry = "(" & Microsoft.VisualBasic.Left(Qry, Len(Qry) - 4) & ")"
             End If

@@ -262,7 +262,7 @@ Partial Public Class frmProjektauftragSuchen
         End If
         objReg = Nothing
 
-        Call UtilForm.SaveWindow(Me)
+        Call UtilForm.SaveWindow(Me, UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize)
 
         CheckSucheAktiv()
         ' Closing is cancelled while a project or Regie search is still running. Filters and
@@ -488,7 +488,7 @@ Partial Public Class frmProjektauftragSuchen
         Dim strCSV As String
 
         ' A nonzero registry setting sends the export straight to CSV and skips Excel.
-        If RegistryInt.GetSetting(3, "VorgangSuche_CSVExport", 0) <> 0 Then
+        If RegistryInt.GetSetting(RegistrySection.Auftrag, "VorgangSuche_CSVExport", 0) <> 0 Then
             strCSV = ExportToCSV()
             If strCSV <> "" Then
                 If MsgBox(Replace("Es wurde eine CSV Datei erstellt." & vbCrLf & "{0}" & vbCrLf & "Ausgabeverzeichnis anzeigen?", "{0}", strCSV), MsgBoxStyle.YesNo, "CSV Export") = MsgBoxResult.Yes Then
@@ -589,7 +589,7 @@ Partial Public Class frmProjektauftragSuchen
                     startInfo.WindowStyle = ProcessWindowStyle.Normal
 
                     System.Diagnostics.Process.Start(startInfo)
-                    RegistryInt.SaveSetting(3, "VorgangSuche_CSVExport", 1)
+                    RegistryInt.SaveSetting(RegistrySection.Auftrag, "VorgangSuche_CSVExport", 1)
                 End If
             Else
                 MsgBox(Ex.Message)

@@ -224,7 +224,7 @@ Partial Class frmProjektauftragSuchen
         Me.SplitContainer2.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.SplitContainer2.EvrovanSCPanel2MinSize = 25
         Me.SplitContainer2.EvrovanSCSplitterRegistryKey = ""
-        Me.SplitContainer2.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.kNone
+        Me.SplitContainer2.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.SplitContainer2.TabIndex = 11
         '
         'cmdWeiterSuchen
@@ -233,7 +233,7 @@ Partial Class frmProjektauftragSuchen
         Me.cmdWeiterSuchen.Location = New System.Drawing.Point(362, 2)
         Me.cmdWeiterSuchen.Name = "cmdWeiterSuchen"
         Me.cmdWeiterSuchen.Size = New System.Drawing.Size(26, 24)
-        Me.cmdWeiterSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.button10x10
+        Me.cmdWeiterSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdWeiterSuchen.EvrovanClickOnEnter = False
         Me.cmdWeiterSuchen.EvrovanImageKey = "SuchenWeiter"
         Me.cmdWeiterSuchen.TabIndex = 30
@@ -435,7 +435,7 @@ Partial Class frmProjektauftragSuchen
         Me.SplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.SplitContainer1.EvrovanSCPanel2MinSize = 25
         Me.SplitContainer1.EvrovanSCSplitterRegistryKey = "ABSuche01"
-        Me.SplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.kNone
+        Me.SplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.SplitContainer1.TabIndex = 10
         '
         'ConfigTree
@@ -841,7 +841,7 @@ Partial Class frmProjektauftragSuchen
         Me.ResultList.EvrovanDGVColsNotInvisible = New String() {"ProgID", "Adresse1Felder", "Adresse2Felder", "Adresse3Felder", "Adresse4Felder", "AuftragFelder", "DatumFelder"}
         Me.ResultList.EvrovanDGVEditColumns = Nothing
         Me.ResultList.EvrovanDGVRegistryKey = "ABSuchFormV2"
-        Me.ResultList.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.kNone
+        Me.ResultList.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.ResultList.EvrovanDGVStyle = True
         Me.ResultList.TabIndex = 10
         '
@@ -920,7 +920,7 @@ Partial Class frmProjektauftragSuchen
         Me.cmdExcelExport.Location = New System.Drawing.Point(220, 3)
         Me.cmdExcelExport.Name = "cmdExcelExport"
         Me.cmdExcelExport.Size = New System.Drawing.Size(26, 24)
-        Me.cmdExcelExport.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.button10x10
+        Me.cmdExcelExport.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdExcelExport.EvrovanClickOnEnter = False
         Me.cmdExcelExport.EvrovanImageKey = "Excel"
         Me.cmdExcelExport.TabIndex = 30
@@ -974,7 +974,7 @@ Partial Class frmProjektauftragSuchen
         Me.cmdOK.Location = New System.Drawing.Point(220, 37)
         Me.cmdOK.Name = "cmdOK"
         Me.cmdOK.Size = New System.Drawing.Size(105, 32)
-        Me.cmdOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.button10x30
+        Me.cmdOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.cmdOK.EvrovanClickOnEnter = False
         Me.cmdOK.EvrovanImageKey = Nothing
         Me.cmdOK.TabIndex = 4
@@ -988,7 +988,7 @@ Partial Class frmProjektauftragSuchen
         Me.cmdZurück.Location = New System.Drawing.Point(327, 37)
         Me.cmdZurück.Name = "cmdZurück"
         Me.cmdZurück.Size = New System.Drawing.Size(105, 32)
-        Me.cmdZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.button10x30
+        Me.cmdZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.cmdZurück.EvrovanClickOnEnter = False
         Me.cmdZurück.EvrovanImageKey = "Zurück"
         Me.cmdZurück.TabIndex = 3

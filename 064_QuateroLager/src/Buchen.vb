@@ -306,7 +306,7 @@ Public Class Buchen
 
         ' The main warehouse is the default. It falls back to 0 when no main warehouse is
         ' configured.
-        Me.Lager = UtilInt.NZ(VorgabenVerwalten.globalVorgaben().Hauptlager, 0)
+        Me.Lager = UtilInt.NZ(Artikel.Suchen.VorgabenVerwalten.globalVorgaben().Hauptlager, 0)
         Me.BuchDatum = Now
         Me.AbgangsOrt = "Lager"
         Me.BuchEk = 0
@@ -343,15 +343,15 @@ Public Class Buchen
     Private Sub RefArtikelPrüfen()
         ' This runs only when the setting for booking the own dealer's article is on. An empty
         ' RevNummer leaves the keys unchanged.
-        If VorgabenVerwalten.globalVorgaben.Artikel_LagerEigenenHändlerBuchen = True Then
+        If Artikel.Suchen.VorgabenVerwalten.globalVorgaben.Artikel_LagerEigenenHändlerBuchen = True Then
             Dim RevID As String = UtilString.NZ(SqlConnector.DLookUp("RevNummer", "Artikel", "Nummer=" & ArtikelID))
             If UtilString.IsStringLeer(RevID) Then Exit Sub
             ' Prüfen auf eigenen (gleichen Schlüsel)
-            Dim EigenerID As Integer = UtilInt.NZ(SqlConnector.DLookUp("Nummer", "Artikel", "HKZ='" & Replace(UtilString.NZ(VorgabenVerwalten.globalVorgaben.Artikel_Eigene_HKZ), "'", "''") & "' AND RevNummer='" & Replace(RevID, "'", "''") & "'"))
+            Dim EigenerID As Integer = UtilInt.NZ(SqlConnector.DLookUp("Nummer", "Artikel", "HKZ='" & Replace(UtilString.NZ(Artikel.Suchen.VorgabenVerwalten.globalVorgaben.Artikel_Eigene_HKZ), "'", "''") & "' AND RevNummer='" & Replace(RevID, "'", "''") & "'"))
             If Not UtilInt.NumLeer(EigenerID) Then
                 ' Eigenen Schlüsseln verwenden
                 Me.ArtikelID = EigenerID
-                Me.HKZ = UtilString.NZ(VorgabenVerwalten.globalVorgaben.Artikel_Eigene_HKZ)
+                Me.HKZ = UtilString.NZ(Artikel.Suchen.VorgabenVerwalten.globalVorgaben.Artikel_Eigene_HKZ)
                 ' This reads after ArtikelID was replaced, so it returns the own article's order
                 ' number.
                 Me.BestellNr = UtilString.NZ(SqlConnector.DLookUp("Bestellnr", "Artikel", "Nummer=" & ArtikelID))
@@ -385,7 +385,7 @@ Public Class Buchen
             clsLager.Lagerbestand = UtilDouble.NZ(clsLager.Lagerbestand, 0) - Me.BuchMenge
             ' The warning needs the global setting and no OhneMeldung. The minimum stock message
             ' appears only when MinBestand is above 0 and stock is not negative.
-            If VorgabenVerwalten.globalVorgaben.LagerBeiMinusMelden Then
+            If Artikel.Suchen.VorgabenVerwalten.globalVorgaben.LagerBeiMinusMelden Then
                 If Not OhneMeldung Then
                     If clsLager.Lagerbestand < 0 Then
                         EvrovanMsgBox.Show("Achtung -  Sie buchen bei dem Artikel: " & Me.BestellNr & " ins Minus")
@@ -468,7 +468,7 @@ Public Class Buchen
             clsBewegung.EK_PREIS = Me.BuchEk
 
             If clsBewegung.Schreiben(Funktionen.Schreibart.Anlegen) Then
-                EvrovanMsgBox.Show("Gebucht", EvrovanMsgBoxStyle.Information, "OK", "", "Lager", "Buchen", "Ware wurde ...")
+                EvrovanMsgBox.Show("Gebucht", EvrovanMsgBoxStyle.PictureInformation, "OK", "", "Lager", "Buchen", "Ware wurde ...")
             End If
             ' AbgangID is the highest PK in LagerbewegungsDaten after the write, not a key
             ' returned by the insert. It is set even when Schreiben reports failure.
@@ -492,7 +492,7 @@ Public Class Buchen
             sql.AddFeldWithValue("LetztEKDatum", Me.BuchDatum)
             sql.AddFeldWithValue("LetzterEK", Me.BuchEk)
 
-            If VorgabenVerwalten.globalVorgaben.Lager_DurchEKInArtikelStammEintragen Then
+            If Artikel.Suchen.VorgabenVerwalten.globalVorgaben.Lager_DurchEKInArtikelStammEintragen Then
                 Dim l As New Lager_Funktionen
                 l.Bestellnr = Me.BestellNr
                 l.Hkz = Me.HKZ
@@ -975,17 +975,17 @@ Public Class Buchen
         ' 2. Buchen
         Dim clsT As New ArtikelUGS_Verarbeiten
 
-        clsT.LeseArt = Datenhandling_Tools.LeseArt.Individuell
+        clsT.LeseArt = Datenhandling_Tools.LeseArt.Erster
+        clsT.opt_Sortierung = "ID"
         Dim Count As Integer = 0
         If Not UtilInt.NumLeer(AufLager) Then
             Me.Lager = AufLager
         End If
-        ' The first record is read with LeseArt Individuell. Later reads in the loop use the UGS
-        ' read type.
+        ' The first record is read with LeseArt Erster. Later reads in the loop take the next ID.
         If clsT.Lesen Then
             Dim clsLP As New Drucken.LagerProtokolle(Me.Lager)
             clsLP.Lager_BuchungsProtokoll_Init()
-            clsT.LeseArt = Sätze.ArtikelSuchSatzDefinition.LeseArtUGS.UGS
+            clsT.LeseArt = Datenhandling_Tools.LeseArt.Naechster
 
             Do
                 ' ArtikelID is reset so that KeysChecken resolves each row from HKZ and BestellNr.
@@ -1007,7 +1007,7 @@ Public Class Buchen
             Loop While clsT.Lesen
 
             ' The protocol is printed only when the setting is above 1.
-            If VorgabenVerwalten.globalVorgaben.Lager_Buchungsprotokoll > 1 Then
+            If Artikel.Suchen.VorgabenVerwalten.globalVorgaben.Lager_Buchungsprotokoll > 1 Then
                 clsLP.Bewegungsprotokoll_Drucken()
             End If
         End If
@@ -1062,17 +1062,17 @@ Public Class Buchen
     ''' <remarks></remarks>
     Public Sub InventurLöschen()
         If Me.Lager = -1 Then
-            If EvrovanMsgBox.Show("Achtung - Sie löschen alle Inventurbestände von allen Lagern. Diese Funktion darf nur zu Beginn der Inventur ausgeführt werden", EvrovanMsgBoxStyle.OkCancel Or EvrovanMsgBoxStyle.Critical, "Inventur löschen", "Abbrechen", "Inventur des Lagers:") = EvrovanMsgBoxResult.Cancel Then
+            If EvrovanMsgBox.Show("Achtung - Sie löschen alle Inventurbestände von allen Lagern. Diese Funktion darf nur zu Beginn der Inventur ausgeführt werden", EvrovanMsgBoxStyle.ButtonYesNoCustum Or EvrovanMsgBoxStyle.PictureCritical, "Inventur löschen", "Abbrechen", "Inventur des Lagers:") <> EvrovanMsgBoxResult.EvrovanYes Then
                 Exit Sub
             End If
         Else
-            If EvrovanMsgBox.Show("Achtung - Sie löschen alle Inventurbestände dieses Lagers. Diese Funktion darf nur zu Beginn der Inventur ausgeführt werden", EvrovanMsgBoxStyle.OkCancel Or EvrovanMsgBoxStyle.Critical, "Inventur löschen", "Abbrechen", "Inventur des Lagers:") = EvrovanMsgBoxResult.Cancel Then
+            If EvrovanMsgBox.Show("Achtung - Sie löschen alle Inventurbestände dieses Lagers. Diese Funktion darf nur zu Beginn der Inventur ausgeführt werden", EvrovanMsgBoxStyle.ButtonYesNoCustum Or EvrovanMsgBoxStyle.PictureCritical, "Inventur löschen", "Abbrechen", "Inventur des Lagers:") <> EvrovanMsgBoxResult.EvrovanYes Then
                 Exit Sub
             End If
         End If
         ' The log entry is written before the update and records the same WHERE clause. Lager -1
         ' clears every warehouse.
-        Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.Artikel, "Inventur löschen: WHERE(Lagernummer=" & Me.Lager & " OR -1=" & Me.Lager & ")", Basis.ProgLog.Wichtigkeit.Information)
+        Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.Artikel, "Inventur löschen: WHERE(Lagernummer=" & Me.Lager & " OR -1=" & Me.Lager & ")", Basis.ProgLog.Wichtigkeit.unkritisch)
 
         SqlConnector.RunSql("UPDATE LagerKopf SET InventurBestand=0 WHERE(Lagernummer=" & Me.Lager & " OR -1=" & Me.Lager & ")")
 
@@ -1129,7 +1129,7 @@ Public Class Buchen
                 ' Rows whose stock is still not 0 after the bookings are forced to 0 directly.
                 SqlConnector.RunSql("UPDATE Lagerkopf SET LagerBestand=0 WHERE Lagerbestand <>0 AND (Lagernummer=" & AusgangsLager & " OR -1=" & AusgangsLager & ")")
             Else
-                EvrovanMsgBox.Show("Das Sichern der aktuellen Bestände ist fehlgeschlagen - Artikelbestände auf 0 setzen wurde nicht ausgeführt", EvrovanMsgBoxStyle.CriticalOK)
+                EvrovanMsgBox.Show("Das Sichern der aktuellen Bestände ist fehlgeschlagen - Artikelbestände auf 0 setzen wurde nicht ausgeführt", EvrovanMsgBoxStyle.PictureCritical)
             End If
         Catch ex As Exception
             MsgBox(ex.ToString) ' Behebung Aktuallisierungskosten

@@ -35,7 +35,7 @@ Public Class Drucken
     Public Function Lager_Buchungsprotokoll_Schreiben(ByVal ArtikelIdent As Long, ByVal BuchungsMenge As Double, Optional ByVal Beschreibung As String = "")
       Try
         If Basis.Datentypen.UtilInt.NumLeer(LagerNummer) Then
-          Basis.Forms.EvrovanMsgBox.Show("Es wurde kein Lager angegeben - Protokoll nicht möglich", Basis.Forms.EvrovanMsgBoxStyle.Exclamation)
+          Basis.Forms.EvrovanMsgBox.Show("Es wurde kein Lager angegeben - Protokoll nicht möglich", Basis.Forms.EvrovanMsgBoxStyle.PictureExclamation)
           Return False
         End If
 
@@ -105,7 +105,7 @@ Public Class Drucken
           Dim FormVorlag As Int32 = 1
           ' Without a Drucken instance, output goes to the viewer with template 1.
           If m_clsDrucken Is Nothing Then
-            AusgabeModus = Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Viewer
+            AusgabeModus = Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau
             FormVorlag = 1
           Else
             AusgabeModus = m_clsDrucken.AusgabeArt
@@ -129,7 +129,7 @@ Public Class Drucken
     ''' Warehouse comes from the Hauptlager default, or 1 when that is empty.
     ''' </summary>
     Public Sub New()
-      MyClass.LagerNummer = Basis.Datentypen.UtilInt.NZ(Quatero.Artikel.Daten.VorgabenVerwalten.globalVorgaben.Hauptlager, 1)
+      MyClass.LagerNummer = Basis.Datentypen.UtilInt.NZ(Quatero.Artikel.Suchen.VorgabenVerwalten.globalVorgaben.Hauptlager, 1)
     End Sub
 
     Public Sub New(ByVal Lager As Int32)
@@ -143,7 +143,7 @@ Public Class Drucken
 
     Public Sub New(clsDrucken As Drucken)
       m_clsDrucken = clsDrucken
-      MyClass.LagerNummer = Basis.Datentypen.UtilInt.NZ(Quatero.Artikel.Daten.VorgabenVerwalten.globalVorgaben.Hauptlager, 1)
+      MyClass.LagerNummer = Basis.Datentypen.UtilInt.NZ(Quatero.Artikel.Suchen.VorgabenVerwalten.globalVorgaben.Hauptlager, 1)
     End Sub
   End Class
 
@@ -181,19 +181,19 @@ Public Class Drucken
   End Sub
 
   Public Sub New()
-    MyClass.AusgabeArt = quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Viewer
+    MyClass.AusgabeArt = quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau
     MyClass.Vorlage = 1
   End Sub
 
   Public Sub New(ByVal Ausgabe As quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus)
     ' Defaults are set first and then overwritten by the arguments.
-    MyClass.AusgabeArt = quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Viewer
+    MyClass.AusgabeArt = quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau
     MyClass.Vorlage = 1
     MyClass.AusgabeArt = Ausgabe
   End Sub
 
   Public Sub New(ByVal Ausgabe As quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus, ByVal FormVorlage As Int32)
-    MyClass.AusgabeArt = quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Viewer
+    MyClass.AusgabeArt = quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau
     MyClass.Vorlage = 1
     MyClass.AusgabeArt = Ausgabe
     MyClass.Vorlage = FormVorlage

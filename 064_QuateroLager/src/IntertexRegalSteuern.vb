@@ -120,7 +120,7 @@ Public Class IntertexRegalSteuern
                 ' Read blocks until the shelf answers, so the connection is closed only after a
                 ' reply.
                 bytes = stream.Read(byteMessage, 0, byteMessage.Length)
-                If Not NumLeer(bytes) Then data = NZ(System.Text.Encoding.ASCII.GetString(byteMessage))
+                If Not UtilInt.NumLeer(bytes) Then data = NZ(System.Text.Encoding.ASCII.GetString(byteMessage))
             Loop While (stream.DataAvailable)
 
             stream.Close()

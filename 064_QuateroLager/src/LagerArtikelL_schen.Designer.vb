@@ -86,7 +86,7 @@ Partial Class LagerArtikelLöschen
         Me.btnVorschau.Location = New System.Drawing.Point(571, 336)
         Me.btnVorschau.Name = "btnVorschau"
         Me.btnVorschau.Size = New System.Drawing.Size(105, 32)
-        Me.btnVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Medium
+        Me.btnVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnVorschau.EvrovanClickOnEnter = False
         Me.btnVorschau.EvrovanImageKey = "Minus"
         Me.btnVorschau.TabIndex = 291
@@ -143,7 +143,7 @@ Partial Class LagerArtikelLöschen
         Me.tbxBestand.EvrovanDataBoundProzentBox = False
         Me.tbxBestand.EvrovanFormatEnabled = False
         Me.tbxBestand.EvrovanFormatString = "#,##0.000"
-        Me.tbxBestand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Text
+        Me.tbxBestand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxBestand.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxBestand.EvrovanOnFocusTextSelected = False
         Me.tbxBestand.EvrovanProzentAusgabeAktivieren = False
@@ -208,7 +208,7 @@ Partial Class LagerArtikelLöschen
         Me.tbx_VonBestellNr.EvrovanDataBoundProzentBox = False
         Me.tbx_VonBestellNr.EvrovanFormatEnabled = False
         Me.tbx_VonBestellNr.EvrovanFormatString = "#,##0.000"
-        Me.tbx_VonBestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Text
+        Me.tbx_VonBestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbx_VonBestellNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbx_VonBestellNr.EvrovanOnFocusTextSelected = False
         Me.tbx_VonBestellNr.EvrovanProzentAusgabeAktivieren = False
@@ -238,7 +238,7 @@ Partial Class LagerArtikelLöschen
         Me.btn_BisMatchcode.Location = New System.Drawing.Point(525, 152)
         Me.btn_BisMatchcode.Name = "btn_BisMatchcode"
         Me.btn_BisMatchcode.Size = New System.Drawing.Size(26, 24)
-        Me.btn_BisMatchcode.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btn_BisMatchcode.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btn_BisMatchcode.EvrovanClickOnEnter = False
         Me.btn_BisMatchcode.EvrovanImageKey = "Suchen"
         Me.btn_BisMatchcode.TabIndex = 160
@@ -247,7 +247,7 @@ Partial Class LagerArtikelLöschen
         Me.btn_VonMatchcode.Location = New System.Drawing.Point(303, 148)
         Me.btn_VonMatchcode.Name = "btn_VonMatchcode"
         Me.btn_VonMatchcode.Size = New System.Drawing.Size(26, 24)
-        Me.btn_VonMatchcode.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btn_VonMatchcode.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btn_VonMatchcode.EvrovanClickOnEnter = False
         Me.btn_VonMatchcode.EvrovanImageKey = "Suchen"
         Me.btn_VonMatchcode.TabIndex = 140
@@ -260,7 +260,7 @@ Partial Class LagerArtikelLöschen
         Me.tbx_VonMatchcode.EvrovanDataBoundProzentBox = False
         Me.tbx_VonMatchcode.EvrovanFormatEnabled = False
         Me.tbx_VonMatchcode.EvrovanFormatString = "#,##0.000"
-        Me.tbx_VonMatchcode.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Text
+        Me.tbx_VonMatchcode.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbx_VonMatchcode.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbx_VonMatchcode.EvrovanOnFocusTextSelected = False
         Me.tbx_VonMatchcode.EvrovanProzentAusgabeAktivieren = False
@@ -282,7 +282,7 @@ Partial Class LagerArtikelLöschen
         Me.tbx_BisMatchcode.EvrovanDataBoundProzentBox = False
         Me.tbx_BisMatchcode.EvrovanFormatEnabled = False
         Me.tbx_BisMatchcode.EvrovanFormatString = "#,##0.000"
-        Me.tbx_BisMatchcode.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Text
+        Me.tbx_BisMatchcode.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbx_BisMatchcode.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbx_BisMatchcode.EvrovanOnFocusTextSelected = False
         Me.tbx_BisMatchcode.EvrovanProzentAusgabeAktivieren = False
@@ -294,7 +294,7 @@ Partial Class LagerArtikelLöschen
         Me.btn_BisArtikelNr.Location = New System.Drawing.Point(525, 126)
         Me.btn_BisArtikelNr.Name = "btn_BisArtikelNr"
         Me.btn_BisArtikelNr.Size = New System.Drawing.Size(26, 24)
-        Me.btn_BisArtikelNr.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btn_BisArtikelNr.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btn_BisArtikelNr.EvrovanClickOnEnter = False
         Me.btn_BisArtikelNr.EvrovanImageKey = "Suchen"
         Me.btn_BisArtikelNr.TabIndex = 120
@@ -303,7 +303,7 @@ Partial Class LagerArtikelLöschen
         Me.btn_VonArtikelNr.Location = New System.Drawing.Point(303, 122)
         Me.btn_VonArtikelNr.Name = "btn_VonArtikelNr"
         Me.btn_VonArtikelNr.Size = New System.Drawing.Size(26, 24)
-        Me.btn_VonArtikelNr.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btn_VonArtikelNr.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btn_VonArtikelNr.EvrovanClickOnEnter = False
         Me.btn_VonArtikelNr.EvrovanImageKey = "Suchen"
         Me.btn_VonArtikelNr.TabIndex = 100
@@ -316,7 +316,7 @@ Partial Class LagerArtikelLöschen
         Me.tbx_VonArtikelNr.EvrovanDataBoundProzentBox = False
         Me.tbx_VonArtikelNr.EvrovanFormatEnabled = False
         Me.tbx_VonArtikelNr.EvrovanFormatString = "#,##0.000"
-        Me.tbx_VonArtikelNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Text
+        Me.tbx_VonArtikelNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbx_VonArtikelNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbx_VonArtikelNr.EvrovanOnFocusTextSelected = False
         Me.tbx_VonArtikelNr.EvrovanProzentAusgabeAktivieren = False
@@ -338,7 +338,7 @@ Partial Class LagerArtikelLöschen
         Me.tbx_BisArtikelNr.EvrovanDataBoundProzentBox = False
         Me.tbx_BisArtikelNr.EvrovanFormatEnabled = False
         Me.tbx_BisArtikelNr.EvrovanFormatString = "#,##0.000"
-        Me.tbx_BisArtikelNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Text
+        Me.tbx_BisArtikelNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbx_BisArtikelNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbx_BisArtikelNr.EvrovanOnFocusTextSelected = False
         Me.tbx_BisArtikelNr.EvrovanProzentAusgabeAktivieren = False
@@ -350,7 +350,7 @@ Partial Class LagerArtikelLöschen
         Me.EvrovanButton1.Location = New System.Drawing.Point(525, 100)
         Me.EvrovanButton1.Name = "EvrovanButton1"
         Me.EvrovanButton1.Size = New System.Drawing.Size(26, 24)
-        Me.EvrovanButton1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.EvrovanButton1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.EvrovanButton1.EvrovanClickOnEnter = False
         Me.EvrovanButton1.EvrovanImageKey = "Suchen"
         Me.EvrovanButton1.TabIndex = 80
@@ -359,7 +359,7 @@ Partial Class LagerArtikelLöschen
         Me.btn_VonBestellnr.Location = New System.Drawing.Point(303, 96)
         Me.btn_VonBestellnr.Name = "btn_VonBestellnr"
         Me.btn_VonBestellnr.Size = New System.Drawing.Size(26, 24)
-        Me.btn_VonBestellnr.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btn_VonBestellnr.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btn_VonBestellnr.EvrovanClickOnEnter = False
         Me.btn_VonBestellnr.EvrovanImageKey = "Suchen"
         Me.btn_VonBestellnr.TabIndex = 60
@@ -375,7 +375,7 @@ Partial Class LagerArtikelLöschen
         Me.cbx_VonHKZ.ArrowBoxColor = System.Drawing.SystemColors.Control
         Me.cbx_VonHKZ.ArrowColor = System.Drawing.Color.Black
         Me.cbx_VonHKZ.BackColor = System.Drawing.Color.White
-        Me.cbx_VonHKZ.BindedControl = CType(Nothing, Quatero.Controls.EvrovanMCComboBox.ControlloAssociato)
+        Me.cbx_VonHKZ.BindedControl = CType(Nothing, Control)
         Me.cbx_VonHKZ.BorderStyle = Quatero.Controls.EvrovanMCComboBox.TipiBordi.Standard
         Me.cbx_VonHKZ.CharacterCasing = System.Windows.Forms.CharacterCasing.Normal
         Me.cbx_VonHKZ.ColumnNum = 4
@@ -419,7 +419,7 @@ Partial Class LagerArtikelLöschen
         Me.tbx_BisBestellNr.EvrovanDataBoundProzentBox = False
         Me.tbx_BisBestellNr.EvrovanFormatEnabled = False
         Me.tbx_BisBestellNr.EvrovanFormatString = "#,##0.000"
-        Me.tbx_BisBestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Text
+        Me.tbx_BisBestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbx_BisBestellNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbx_BisBestellNr.EvrovanOnFocusTextSelected = False
         Me.tbx_BisBestellNr.EvrovanProzentAusgabeAktivieren = False
@@ -438,7 +438,7 @@ Partial Class LagerArtikelLöschen
         Me.cbx_BisHKZ.ArrowBoxColor = System.Drawing.SystemColors.Control
         Me.cbx_BisHKZ.ArrowColor = System.Drawing.Color.Black
         Me.cbx_BisHKZ.BackColor = System.Drawing.Color.White
-        Me.cbx_BisHKZ.BindedControl = CType(Nothing, Quatero.Controls.EvrovanMCComboBox.ControlloAssociato)
+        Me.cbx_BisHKZ.BindedControl = CType(Nothing, Control)
         Me.cbx_BisHKZ.BorderStyle = Quatero.Controls.EvrovanMCComboBox.TipiBordi.Standard
         Me.cbx_BisHKZ.CharacterCasing = System.Windows.Forms.CharacterCasing.Normal
         Me.cbx_BisHKZ.ColumnNum = 4
@@ -497,7 +497,7 @@ Partial Class LagerArtikelLöschen
         Me.grdDruckDaten.EvrovanDGVColsNotInvisible = Nothing
         Me.grdDruckDaten.EvrovanDGVEditColumns = Nothing
         Me.grdDruckDaten.EvrovanDGVRegistryKey = ""
-        Me.grdDruckDaten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdDruckDaten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdDruckDaten.EvrovanDGVStyle = True
         Me.grdDruckDaten.TabIndex = 0
         Me.cbx_VonLager.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

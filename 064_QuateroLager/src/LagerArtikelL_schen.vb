@@ -375,13 +375,13 @@ Public Class LagerArtikelLöschen
         ' Nothing is deleted unless the user answers Yes. The filter is rebuilt here from the
         ' current control values, so edits made after viewing the preview change what gets
         ' deleted.
-        If Quatero.Basis.Forms.EvrovanMsgBox.Show("Achtung - Sie beabsichtigen Lagerartikel zu löschen. Diese Aktion kann nicht mehr rückgängig gemacht werden", EvrovanMsgBoxStyle.YesNo, "Lagerartikel löschen", "Abbrechen", "Lagerartikel löschen", "löschen", "Lagerartikel löschen") = Windows.Forms.DialogResult.Yes Then
+        If Quatero.Basis.Forms.EvrovanMsgBox.Show("Achtung - Sie beabsichtigen Lagerartikel zu löschen. Diese Aktion kann nicht mehr rückgängig gemacht werden", EvrovanMsgBoxStyle.ButtonYesNo, "Lagerartikel löschen", "Abbrechen", "Lagerartikel löschen", "löschen", "Lagerartikel löschen") = Windows.Forms.DialogResult.Yes Then
 
             Dim LagFkt As New Lager_Funktionen
             ' The same call as the preview, but with True as the second argument; only this button
             ' passes True.
             LagFkt.LagerArtikelLöschen(EingrenzungBasteln, True)
-            EvrovanMsgBox.Show("Fertig", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Fertig", EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
 
     End Sub

@@ -40,7 +40,7 @@ Public Class LagerBewegungs_Satz
     ''' compare against, so it must be valid as both.
     ''' </summary>
     Public Property opt_Sortierung As String = "PK"
-    Public Property LeseArt As LeseArt
+    Public Property LeseArt As Funktionen.LeseArt
 
     Public Sub Init()
         Lagernummer = 0
@@ -143,11 +143,11 @@ Public Class LagerBewegungs_Satz
     ''' Both branches write only when neither Lagernummer nor LagerArtikelIdent counts as empty.
     ''' Otherwise nothing is written and True is still returned.
     ''' </summary>
-    Public Function Schreiben(ByVal Art As Schreibart) As Boolean
+    Public Function Schreiben(ByVal Art As Funktionen.Schreibart) As Boolean
         Dim aufgrundschluessel As Boolean = True
         Try
 
-            If Art = Schreibart.Update Then 'Update
+            If Art = Funktionen.Schreibart.Update Then 'Update
                 If UtilInt.NumLeer(Lagernummer) = False And UtilInt.NumLeer(LagerArtikelIdent) = False Then
                     ' The update is keyed by Lagernummer and LagerArtikelIdent, not by PK, so
                     ' it applies to every row with that pair.

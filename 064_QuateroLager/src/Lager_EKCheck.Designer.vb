@@ -51,7 +51,7 @@ Partial Class Lager_EKCheck
         Me.grdArtikel.EvrovanDGVColsNotInvisible = Nothing
         Me.grdArtikel.EvrovanDGVEditColumns = Nothing
         Me.grdArtikel.EvrovanDGVRegistryKey = ""
-        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Allways
+        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdArtikel.TabIndex = 0
         '
         'Aktualisieren
@@ -107,7 +107,7 @@ Partial Class Lager_EKCheck
         Me.btnOK.Location = New System.Drawing.Point(671, 372)
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(105, 32)
-        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOK.EvrovanClickOnEnter = False
         Me.btnOK.EvrovanImageKey = "OK"
         Me.btnOK.TabIndex = 1
@@ -181,7 +181,7 @@ Partial Class Lager_EKCheck
         Me.btnBerechnen.Location = New System.Drawing.Point(521, 20)
         Me.btnBerechnen.Name = "btnBerechnen"
         Me.btnBerechnen.Size = New System.Drawing.Size(105, 32)
-        Me.btnBerechnen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnBerechnen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnBerechnen.EvrovanClickOnEnter = False
         Me.btnBerechnen.EvrovanImageKey = Nothing
         Me.btnBerechnen.TabIndex = 120
@@ -208,7 +208,7 @@ Partial Class Lager_EKCheck
         Me.bxAbweichung.EvrovanDataBoundProzentBox = False
         Me.bxAbweichung.EvrovanFormatEnabled = True
         Me.bxAbweichung.EvrovanFormatString = "#,##0.00"
-        Me.bxAbweichung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanDoubleFormat
+        Me.bxAbweichung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.bxAbweichung.EvrovanOnFocusCursorOnTextEnd = False
         Me.bxAbweichung.EvrovanOnFocusTextSelected = False
         Me.bxAbweichung.EvrovanProzentAusgabeAktivieren = False

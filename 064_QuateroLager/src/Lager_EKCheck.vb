@@ -17,7 +17,7 @@ Public Class Lager_EKCheck
         F = New Lager_Funktionen
         ' Checked before CDbl below, which throws on empty text.
         If UtilString.IsStringLeer(cbxHKZ.Text) Or UtilDouble.NumLeer(Me.bxAbweichung.Text) Then
-            EvrovanMsgBox.Show("Bitte wäheln Sie den Händler und geben die Abweichung in % an", EvrovanMsgBoxStyle.OKOnly)
+            EvrovanMsgBox.Show("Bitte wäheln Sie den Händler und geben die Abweichung in % an", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
         F.Hkz = cbxHKZ.Text
@@ -26,7 +26,7 @@ Public Class Lager_EKCheck
 
         ' Reads only rows of the current ProgID, after Lager_EKCheck ran; quotes are doubled so
         ' the id cannot break the SQL literal.
-        m_SqlRe = Artikel_GlobalVar.SqlConnector.GetDataEdit("SELECT * FROM Lager_EKCheckTMP WHERE ProgID='" & Replace(SharedFunktionen.GetProgId, "'", "''") & "' Order By Bestellnr")
+        m_SqlRe = Artikel.Utilities.Artikel_GlobalVar.SqlConnector.GetDataEdit("SELECT * FROM Lager_EKCheckTMP WHERE ProgID='" & Replace(SharedFunktionen.GetProgId, "'", "''") & "' Order By Bestellnr")
 
         Me.grdArtikel.DataSource = m_SqlRe.DataTable
 

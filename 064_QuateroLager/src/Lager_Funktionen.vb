@@ -16,10 +16,10 @@ Public Class Lager_Funktionen
     Public Property MitReferenzMengen_Bestellt As Boolean
 
     Public Sub New()
-        LetzteInventur = DateAdd(DateInterval.Year, -1, VorgabenVerwalten.globalVorgaben().InventurDatum)
-        VerplantBeiDisponibleAbziehen = Not VorgabenVerwalten.globalVorgaben().BeiBestandGleichBuchen
-        MitReferenzMengen_Verplant = VorgabenVerwalten.globalVorgaben().Lager_VerplantMitReferenzArtikel
-        MitReferenzMengen_Bestellt = VorgabenVerwalten.globalVorgaben().Lager_BestelltMitReferenzMengen
+        LetzteInventur = DateAdd(DateInterval.Year, -1, Artikel.Suchen.VorgabenVerwalten.globalVorgaben().InventurDatum)
+        VerplantBeiDisponibleAbziehen = Not Artikel.Suchen.VorgabenVerwalten.globalVorgaben().BeiBestandGleichBuchen
+        MitReferenzMengen_Verplant = Artikel.Suchen.VorgabenVerwalten.globalVorgaben().Lager_VerplantMitReferenzArtikel
+        MitReferenzMengen_Bestellt = Artikel.Suchen.VorgabenVerwalten.globalVorgaben().Lager_BestelltMitReferenzMengen
     End Sub
 
     Sub ArtikelInfoAnzeige()
@@ -42,16 +42,16 @@ Public Class Lager_Funktionen
     Function LagerArtikelLöschen(ByVal WhereEingrenzung As String, ByVal Loeschen As Boolean) As DataTable
         Dim SqlCmd As SqlClient.SqlCommand = New SqlClient.SqlCommand
         SqlCmd.CommandTimeout = 1800
-        SqlCmd.Connection = Artikel_GlobalVar.SqlConnector.GetSqlCon
+        SqlCmd.Connection = Artikel.Utilities.Artikel_GlobalVar.SqlConnector.GetSqlCon
         SqlCmd.CommandType = CommandType.StoredProcedure
         SqlCmd.CommandText = "[Lager_DatenLöschen]"
 
         SqlCmd.Parameters.AddWithValue("@Wherestr", WhereEingrenzung)
         SqlCmd.Parameters.AddWithValue("@Loeschen", Loeschen)
 
-        Dim DT As DataTable = Artikel_GlobalVar.SqlConnector.GetData(SqlCmd)
+        Dim DT As DataTable = Artikel.Utilities.Artikel_GlobalVar.SqlConnector.GetData(SqlCmd)
 
-        If Loeschen = True Then Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.SY_Modul_Lager, "Lagerartikel löschen: " & WhereEingrenzung, Basis.ProgLog.Wichtigkeit.Normal)
+        If Loeschen = True Then Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.Artikel, "Lagerartikel löschen: " & WhereEingrenzung, Basis.ProgLog.Wichtigkeit.unkritisch)
 
         Return DT
     End Function
@@ -154,9 +154,9 @@ Public Class Lager_Funktionen
         DurchschnittsEKInArtikelStammEintragen = ek
 
         If Not UtilDouble.NumLeer(ek) And InStammSchreiben Then
-            Dim Menge As Double = UtilDouble.NZ(Artikel_GlobalVar.SqlConnector.DLookUp("PreisPer", "Artikel", "HKZ='" & Replace(Hkz, "'", "''") & "' AND BestellNr='" & Replace(Bestellnr, "'", "''") & "'"), 0)
+            Dim Menge As Double = UtilDouble.NZ(Artikel.Utilities.Artikel_GlobalVar.SqlConnector.DLookUp("PreisPer", "Artikel", "HKZ='" & Replace(Hkz, "'", "''") & "' AND BestellNr='" & Replace(Bestellnr, "'", "''") & "'"), 0)
             If UtilDouble.NumLeer(Menge) = True Then Menge = 1
-            Artikel_GlobalVar.SqlConnector.RunSql("UPDATE Artikel SET Netto=" & UtilString.ReplaceKomma(ek * Menge) & " WHERE HKZ='" & Replace(Hkz, "'", "''") & "' AND BestellNr='" & Replace(Bestellnr, "'", "''") & "'")
+            Artikel.Utilities.Artikel_GlobalVar.SqlConnector.RunSql("UPDATE Artikel SET Netto=" & UtilString.ReplaceKomma(ek * Menge) & " WHERE HKZ='" & Replace(Hkz, "'", "''") & "' AND BestellNr='" & Replace(Bestellnr, "'", "''") & "'")
         End If
 
     End Function
@@ -463,7 +463,7 @@ Public Class Lager_Funktionen
         End Function
 
         Public Function Get_Lager_Bestand_Info() As String
-            Dim LagerBestand As Double = Artikel_GlobalVar.SqlConnector.DLookUp("LagerBestand", "Lagerkopf", "HKZ='" & Replace(m_Lager_Funktionen.Hkz, "'", "''") & "' AND BestellNr='" & Replace(m_Lager_Funktionen.Bestellnr, "'", "''") & "'")
+            Dim LagerBestand As Double = Artikel.Utilities.Artikel_GlobalVar.SqlConnector.DLookUp("LagerBestand", "Lagerkopf", "HKZ='" & Replace(m_Lager_Funktionen.Hkz, "'", "''") & "' AND BestellNr='" & Replace(m_Lager_Funktionen.Bestellnr, "'", "''") & "'")
             Dim Bestellteinfo As Double = GetBestellteMenge()
             Dim VerplanteMenge_Info As Double = GetVerplanteMenge(-1, "")
             Dim Disponibel As Double = Artikel_GetLagerDisponibel()

@@ -258,7 +258,7 @@ Partial Class Lager_ImportExport
         Me.btnVorschau.Location = New System.Drawing.Point(544, 313)
         Me.btnVorschau.Name = "btnVorschau"
         Me.btnVorschau.Size = New System.Drawing.Size(105, 32)
-        Me.btnVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Big
+        Me.btnVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnVorschau.EvrovanClickOnEnter = False
         Me.btnVorschau.EvrovanImageKey = "Excel"
         Me.btnVorschau.TabIndex = 293
@@ -287,7 +287,7 @@ Partial Class Lager_ImportExport
         Me.Dateiname.EvrovanDataBoundProzentBox = False
         Me.Dateiname.EvrovanFormatEnabled = False
         Me.Dateiname.EvrovanFormatString = "#,##0.00"
-        Me.Dateiname.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NO_NUMERIC_VALUE
+        Me.Dateiname.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.Dateiname.EvrovanOnFocusCursorOnTextEnd = False
         Me.Dateiname.EvrovanOnFocusTextSelected = False
         Me.Dateiname.EvrovanProzentAusgabeAktivieren = False
@@ -302,7 +302,7 @@ Partial Class Lager_ImportExport
         Me.DateiSuchen.Location = New System.Drawing.Point(558, 26)
         Me.DateiSuchen.Name = "DateiSuchen"
         Me.DateiSuchen.Size = New System.Drawing.Size(26, 24)
-        Me.DateiSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.DateiSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.DateiSuchen.EvrovanClickOnEnter = False
         Me.DateiSuchen.EvrovanImageKey = "OpenFolder"
         Me.DateiSuchen.TabIndex = 66
@@ -421,7 +421,7 @@ Partial Class Lager_ImportExport
         Me.grdExportDaten.EvrovanDGVColsNotInvisible = Nothing
         Me.grdExportDaten.EvrovanDGVEditColumns = Nothing
         Me.grdExportDaten.EvrovanDGVRegistryKey = "EvrovanForm_EvrovanDataGridView1"
-        Me.grdExportDaten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.BOTH_ALL_BUTTONS
+        Me.grdExportDaten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdExportDaten.EvrovanDGVStyle = True
         Me.grdExportDaten.TabIndex = 24
         '

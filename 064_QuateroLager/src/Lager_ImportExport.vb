@@ -499,14 +499,14 @@ Public Class Lager_ImportExport
 
             objSheet = Nothing
 
-            CType(objex.ActiveWorkbook, Excel._Workbook).Close()
+            CType(objex.ActiveWorkbook, Excel.Workbook).Close()
             objex.Quit()
             objex = Nothing
 
 
             Me.Cursor = Cursors.Default
 
-            EvrovanMsgBox.Show("Import beendet", EvrovanMsgBoxStyle.NurOK)
+            EvrovanMsgBox.Show("Import beendet", EvrovanMsgBoxStyle.ButtonOKOnly)
 
 
         Catch ex As Exception
@@ -519,31 +519,31 @@ Public Class Lager_ImportExport
     Private Sub Import()
         Dim LagerFunk As New Lager_Funktionen
         If UtilString.IsStringLeer(Me.Dateiname.Text) Then
-            EvrovanMsgBox.Show("Es wurde keine Excel Datei angegeben", EvrovanMsgBoxStyle.NurOK)
+            EvrovanMsgBox.Show("Es wurde keine Excel Datei angegeben", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 
-        Dim Erg1 As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Möchten Sie die Lagerartikel aus der Sicherung: " & Me.Dateiname.Text & " wiederherstellen? Bewegungs- und Inventurdaten werden NICHT wiederhergestellt.", EvrovanMsgBoxStyle.JaNein, _
+        Dim Erg1 As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Möchten Sie die Lagerartikel aus der Sicherung: " & Me.Dateiname.Text & " wiederherstellen? Bewegungs- und Inventurdaten werden NICHT wiederhergestellt.", EvrovanMsgBoxStyle.ButtonYesNo, _
                                                        "Wiederherstellen", "Nicht wiederherstellen")
-        If Erg1 <> EvrovanMsgBoxResult.Ja Then Return
+        If Erg1 <> EvrovanMsgBoxResult.EvrovanYes Then Return
 
         ' Declining the restore above ends the import. Declining this delete still restores the
         ' data, only without deleting first.
         Dim Erg2 As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Sollen die Lagerartikel im eingegrenzten Bereich vor dem Wiederherstellen gelöscht werden?", _
-                                                       EvrovanMsgBoxStyle.JaNein, _
+                                                       EvrovanMsgBoxStyle.ButtonYesNo, _
                                                        "Löschen", "Nicht löschen")
-        If Erg2 = EvrovanMsgBoxResult.Ja Then
+        If Erg2 = EvrovanMsgBoxResult.EvrovanYes Then
 
-            Dim Erg3 As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Bitte kontrollieren Sie die Sicherungs-Excel-Datei bevor Sie fortfahren. Eine aktuelle Datensicherung wird empfohlen", EvrovanMsgBoxStyle.JaNein, _
+            Dim Erg3 As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Bitte kontrollieren Sie die Sicherungs-Excel-Datei bevor Sie fortfahren. Eine aktuelle Datensicherung wird empfohlen", EvrovanMsgBoxStyle.ButtonYesNo, _
                                                            "Fortfahren", "Abbrechen")
-            If Erg3 <> EvrovanMsgBoxResult.Ja Then Return
+            If Erg3 <> EvrovanMsgBoxResult.EvrovanYes Then Return
 
             ' Selecting all stock data asks one more time, because the delete then empties the
             ' whole stock.
             If Me.chkAlleLagerDaten.Checked = True Then
-                Dim Erg4 As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Achtung - Sie haben alle Lagerdaten eingegrenzt. Ihr Lager wird komplett gelöscht", EvrovanMsgBoxStyle.JaNein, _
+                Dim Erg4 As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Achtung - Sie haben alle Lagerdaten eingegrenzt. Ihr Lager wird komplett gelöscht", EvrovanMsgBoxStyle.ButtonYesNo, _
                                                                "Fortfahren", "Abbrechen")
-                If Erg4 <> EvrovanMsgBoxResult.Ja Then Return
+                If Erg4 <> EvrovanMsgBoxResult.EvrovanYes Then Return
 
             End If
 
@@ -553,7 +553,7 @@ Public Class Lager_ImportExport
             ' preview and export use.
             LagerFunk.LagerArtikelLöschen(EingrenzungBasteln, True)
 
-            EvrovanMsgBox.Show("Artikel wurden gelöscht - Daten werden wiederhergestellt", EvrovanMsgBoxStyle.NurOK)
+            EvrovanMsgBox.Show("Artikel wurden gelöscht - Daten werden wiederhergestellt", EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
 
         ExcelTabelleLesenUndImportieren()
@@ -566,10 +566,10 @@ Public Class Lager_ImportExport
         grdExportDatenVorschauSetzen()
         If (grdExportDaten.DataSource Is Nothing) Then Return
 
-        Dim Result As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Die selektierten Lagerdaten jetzt in eine Exceldatei exportieren", EvrovanMsgBoxStyle.JaNein, _
+        Dim Result As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Die selektierten Lagerdaten jetzt in eine Exceldatei exportieren", EvrovanMsgBoxStyle.ButtonYesNo, _
                                                   "Daten exportieren", "Abbrechen", "Datenexport starten")
         ' Only an explicit Nein cancels. Any other result continues the export.
-        If Result = EvrovanMsgBoxResult.Nein Then Exit Sub
+        If Result = EvrovanMsgBoxResult.EvrovanNo Then Exit Sub
 
 
         Me.Cursor = Cursors.WaitCursor
@@ -577,69 +577,69 @@ Public Class Lager_ImportExport
         Dim xlFormat As New ExcelConFeldFormatCollection
 
         If xl.CheckExcel() Then
-            Dim xlff As New ExcelConFeldFormat("LagerArtikelIdent", "", UtilDatentyp.Coll_Int32)
+            Dim xlff As New ExcelConFeldFormat("LagerArtikelIdent", "", UtilDatentyp.TypInteger)
             xlFormat.Add(xlff)
 
-            xlff = New ExcelConFeldFormat("LagerNummer", "", UtilDatentyp.Coll_Byte)
+            xlff = New ExcelConFeldFormat("LagerNummer", "", UtilDatentyp.TypByte)
             xlFormat.Add(xlff)
 
-            xlff = New ExcelConFeldFormat("ArtikelIdent", "", UtilDatentyp.Coll_Int32)
+            xlff = New ExcelConFeldFormat("ArtikelIdent", "", UtilDatentyp.TypInteger)
             xlFormat.Add(xlff)
 
-            xlff = New ExcelConFeldFormat("Bestellnr", "", UtilDatentyp.Coll_String)
+            xlff = New ExcelConFeldFormat("Bestellnr", "", UtilDatentyp.TypString)
             xlFormat.Add(xlff)
 
-            xlff = New ExcelConFeldFormat("HKZ", "", UtilDatentyp.Coll_String)
+            xlff = New ExcelConFeldFormat("HKZ", "", UtilDatentyp.TypString)
             xlFormat.Add(xlff)
 
-            xlff = New ExcelConFeldFormat("Lagerfach Nr", "", UtilDatentyp.Coll_String)
+            xlff = New ExcelConFeldFormat("Lagerfach Nr", "", UtilDatentyp.TypString)
             xlFormat.Add(xlff)
-            xlff = New ExcelConFeldFormat("Mwst", "", UtilDatentyp.Coll_Double)
-            xlFormat.Add(xlff)
-
-            xlff = New ExcelConFeldFormat("Min Bestand", "#,##0.00", UtilDatentyp.Coll_Double)
+            xlff = New ExcelConFeldFormat("Mwst", "", UtilDatentyp.TypDouble)
             xlFormat.Add(xlff)
 
-            xlff = New ExcelConFeldFormat("Max Bestand", "#,##0.00", UtilDatentyp.Coll_Double)
+            xlff = New ExcelConFeldFormat("Min Bestand", "#,##0.00", UtilDatentyp.TypDouble)
             xlFormat.Add(xlff)
 
-            xlff = New ExcelConFeldFormat("Opt Bestand", "#,##0.00", UtilDatentyp.Coll_Double)
+            xlff = New ExcelConFeldFormat("Max Bestand", "#,##0.00", UtilDatentyp.TypDouble)
             xlFormat.Add(xlff)
 
-            xlff = New ExcelConFeldFormat("Verkauft", "#,##0.00", UtilDatentyp.Coll_Double)
+            xlff = New ExcelConFeldFormat("Opt Bestand", "#,##0.00", UtilDatentyp.TypDouble)
             xlFormat.Add(xlff)
 
-            xlff = New ExcelConFeldFormat("LagerBestand", "#,##0.00", UtilDatentyp.Coll_Double)
+            xlff = New ExcelConFeldFormat("Verkauft", "#,##0.00", UtilDatentyp.TypDouble)
             xlFormat.Add(xlff)
 
-            xlff = New ExcelConFeldFormat("InventurBestand", "#,##0.00", UtilDatentyp.Coll_Double)
+            xlff = New ExcelConFeldFormat("LagerBestand", "#,##0.00", UtilDatentyp.TypDouble)
             xlFormat.Add(xlff)
 
-            xlff = New ExcelConFeldFormat("Differenz Stk", "#,##0.00", UtilDatentyp.Coll_Double)
+            xlff = New ExcelConFeldFormat("InventurBestand", "#,##0.00", UtilDatentyp.TypDouble)
             xlFormat.Add(xlff)
 
-            xlff = New ExcelConFeldFormat("Differenz DM", "#,##0.00", UtilDatentyp.Coll_Double)
+            xlff = New ExcelConFeldFormat("Differenz Stk", "#,##0.00", UtilDatentyp.TypDouble)
             xlFormat.Add(xlff)
 
-            xlff = New ExcelConFeldFormat("DurchschnittEK", "#,##0.00", UtilDatentyp.Coll_Double)
+            xlff = New ExcelConFeldFormat("Differenz DM", "#,##0.00", UtilDatentyp.TypDouble)
             xlFormat.Add(xlff)
 
-            xlff = New ExcelConFeldFormat("ABC", "", UtilDatentyp.Coll_Double)
+            xlff = New ExcelConFeldFormat("DurchschnittEK", "#,##0.00", UtilDatentyp.TypDouble)
             xlFormat.Add(xlff)
 
-            xlff = New ExcelConFeldFormat("ABCProzent", "#,##0.00", UtilDatentyp.Coll_Double)
+            xlff = New ExcelConFeldFormat("ABC", "", UtilDatentyp.TypDouble)
             xlFormat.Add(xlff)
 
-            xlff = New ExcelConFeldFormat("Gelöscht", "", UtilDatentyp.Coll_Boolean)
+            xlff = New ExcelConFeldFormat("ABCProzent", "#,##0.00", UtilDatentyp.TypDouble)
             xlFormat.Add(xlff)
 
-            xlff = New ExcelConFeldFormat("LöschDatum", "", UtilDatentyp.Coll_Date)
+            xlff = New ExcelConFeldFormat("Gelöscht", "", UtilDatentyp.TypString)
+            xlFormat.Add(xlff)
+
+            xlff = New ExcelConFeldFormat("LöschDatum", "", UtilDatentyp.TypDate)
             xlFormat.Add(xlff)
 
             xl.FeldFormatColl = xlFormat
             xl.NewWorkbook(Nothing)
 
-            xl.InvisibleColsColl = grdExportDaten.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.DBFeldAsString)
+            xl.InvisibleColsColl = grdExportDaten.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.DataPropertyName)
             xl.Export(DirectCast(grdExportDaten.DataSource, DataTable), True)
             xl.Show()
         End If

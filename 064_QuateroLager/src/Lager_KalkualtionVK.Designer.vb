@@ -46,7 +46,7 @@ Partial Class Lager_KalkualtionVK
         Me.grdArtikel.EvrovanDGVColsNotInvisible = Nothing
         Me.grdArtikel.EvrovanDGVEditColumns = Nothing
         Me.grdArtikel.EvrovanDGVRegistryKey = ""
-        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdArtikel.TabIndex = 0
         '
         'lblUGS_VonHKZ
@@ -113,7 +113,7 @@ Partial Class Lager_KalkualtionVK
         Me.btnBerechnen.Location = New System.Drawing.Point(245, 19)
         Me.btnBerechnen.Name = "btnBerechnen"
         Me.btnBerechnen.Size = New System.Drawing.Size(105, 32)
-        Me.btnBerechnen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Kleine_Taste
+        Me.btnBerechnen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnBerechnen.EvrovanClickOnEnter = False
         Me.btnBerechnen.EvrovanImageKey = Nothing
         Me.btnBerechnen.TabIndex = 120

@@ -29,7 +29,7 @@ Public Class Lager_KalkualtionVK
 
         ' The grid binds to this editable result, so m_SqlRe must stay in a field for the later
         ' SaveChanges.
-        m_SqlRe = Artikel_GlobalVar.SqlConnector.GetDataEdit("SELECT * FROM Artikel_Kalkulation_VKListe")
+        m_SqlRe = Artikel.Utilities.Artikel_GlobalVar.SqlConnector.GetDataEdit("SELECT * FROM Artikel_Kalkulation_VKListe")
         grdArtikel.DataSource = m_SqlRe.DataTable
     End Sub
 #End Region
@@ -63,13 +63,13 @@ Public Class Lager_KalkualtionVK
 
         ' Stop before anything is saved when no dealer is picked.
         If UtilString.IsStringLeer(cbxHKZ.Text) Then
-            EvrovanMsgBox.Show("Bitte wählen Sie einen Händler", EvrovanMsgBoxStyle.OKOnly)
+            EvrovanMsgBox.Show("Bitte wählen Sie einen Händler", EvrovanMsgBoxStyle.ButtonOKOnly)
             cbxHKZ.Focus()
             Exit Sub
         End If
 
         If EvrovanMsgBox.Show("Möchten Sie die Kalkulation des festen Listenpreises jetzt starten",
-                        EvrovanMsgBoxStyle.YesNo, "Kalkulation starten", "Abbrechen", "Preiskalkulation") = EvrovanMsgBoxResult.Yes Then
+                        EvrovanMsgBoxStyle.ButtonYesNo, "Kalkulation starten", "Abbrechen", "Preiskalkulation") = EvrovanMsgBoxResult.EvrovanYes Then
             ' Commit the cell still being edited, or its value is missing from the table that
             ' SaveChanges writes.
             Me.grdArtikel.EndEdit()

@@ -46,7 +46,7 @@ Partial Class Lager_Konsistenz
         Me.grdArtikel.EvrovanDGVColsNotInvisible = Nothing
         Me.grdArtikel.EvrovanDGVEditColumns = Nothing
         Me.grdArtikel.EvrovanDGVRegistryKey = ""
-        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.ColumnWidth
+        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidth
         Me.grdArtikel.TabIndex = 0
         '
         'Lagernummer
@@ -90,7 +90,7 @@ Partial Class Lager_Konsistenz
         Me.btnReorg.Location = New System.Drawing.Point(244, 362)
         Me.btnReorg.Name = "btnReorg"
         Me.btnReorg.Size = New System.Drawing.Size(105, 32)
-        Me.btnReorg.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+        Me.btnReorg.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnReorg.EvrovanClickOnEnter = False
         Me.btnReorg.EvrovanImageKey = "Refresh"
         Me.btnReorg.TabIndex = 1
@@ -106,7 +106,7 @@ Partial Class Lager_Konsistenz
         Me.btnLöschen.Location = New System.Drawing.Point(380, 362)
         Me.btnLöschen.Name = "btnLöschen"
         Me.btnLöschen.Size = New System.Drawing.Size(105, 32)
-        Me.btnLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+        Me.btnLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnLöschen.EvrovanClickOnEnter = False
         Me.btnLöschen.EvrovanImageKey = "Minus"
         Me.btnLöschen.TabIndex = 2
@@ -121,7 +121,7 @@ Partial Class Lager_Konsistenz
         Me.btnDoppelteAnzeigen.Location = New System.Drawing.Point(133, 362)
         Me.btnDoppelteAnzeigen.Name = "btnDoppelteAnzeigen"
         Me.btnDoppelteAnzeigen.Size = New System.Drawing.Size(105, 32)
-        Me.btnDoppelteAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+        Me.btnDoppelteAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnDoppelteAnzeigen.EvrovanClickOnEnter = False
         Me.btnDoppelteAnzeigen.EvrovanImageKey = ""
         Me.btnDoppelteAnzeigen.TabIndex = 3

@@ -31,7 +31,7 @@ Public Class Lager_Satz
         ' For example, if the highest number is 7, the new warehouse gets 8.
         Nummer = UtilInt.NZ(SqlConnector.DMax("Nummer", "Lager", ""), 0) + 1
         Bezeichnung = "Neues Lager"
-        Schreiben(Schreibart.Anlegen)
+        Schreiben(Funktionen.Schreibart.Anlegen)
         Return Nummer
     End Function
 
@@ -53,7 +53,7 @@ Public Class Lager_Satz
 
     Public Property opt_Sortierung As String = "Nummer"
 
-    Public Property LeseArt As LeseArt
+    Public Property LeseArt As Funktionen.LeseArt
 #End Region
 #Region "Datenbank IO"
 
@@ -69,7 +69,7 @@ Public Class Lager_Satz
 
             Return True
         Catch ex As Exception
-            Call EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.ShowSmall)
+            Call EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.ButtonOKOnly)
             Return False
         End Try
     End Function
@@ -93,16 +93,16 @@ Public Class Lager_Satz
             sql.Execute()
             Return True
         Catch ex As Exception
-            Call EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.ShowSmall)
+            Call EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.ButtonOKOnly)
             Return False
         End Try
     End Function
 
-    Public Function Schreiben(Art As Schreibart) As Boolean
+    Public Function Schreiben(Art As Funktionen.Schreibart) As Boolean
         Dim retval As Boolean = True
         Try
             REM Satz updaten, keine Auto-Inkrements definiert
-            If Art = Schreibart.Update Then
+            If Art = Funktionen.Schreibart.Update Then
                 ' The row is found by Nummer, so Nummer itself is never changed by an update.
                 Dim sql As New SqlShortUpdate("Lager", "Nummer=" & Nummer.ToString)
                 retval = SatzBesetzen(sql)
@@ -116,7 +116,7 @@ Public Class Lager_Satz
                 End If
             End If
         Catch ex As Exception
-            Call EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.ShowSmall)
+            Call EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.ButtonOKOnly)
             retval = False
         End Try
         Return retval
@@ -168,7 +168,7 @@ Public Class Lager_Satz
             End If
 
         Catch ex As Exception
-            Call EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.ShowSmall)
+            Call EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.ButtonOKOnly)
             Return False
         End Try
     End Function

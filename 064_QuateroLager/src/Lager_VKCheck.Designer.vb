@@ -52,7 +52,7 @@ Partial Class Lager_VKCheck
         Me.grdArtikel.EvrovanDGVColsNotInvisible = Nothing
         Me.grdArtikel.EvrovanDGVEditColumns = Nothing
         Me.grdArtikel.EvrovanDGVRegistryKey = ""
-        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.TumpLayout_Separately_File
+        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdArtikel.TabIndex = 0
         '
         'btnOK
@@ -63,7 +63,7 @@ Partial Class Lager_VKCheck
         Me.btnOK.Location = New System.Drawing.Point(671, 372)
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(105, 32)
-        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOK.EvrovanClickOnEnter = False
         Me.btnOK.EvrovanImageKey = "OK"
         Me.btnOK.TabIndex = 1
@@ -137,7 +137,7 @@ Partial Class Lager_VKCheck
         Me.btnBerechnen.Location = New System.Drawing.Point(521, 20)
         Me.btnBerechnen.Name = "btnBerechnen"
         Me.btnBerechnen.Size = New System.Drawing.Size(105, 32)
-        Me.btnBerechnen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnBerechnen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnBerechnen.EvrovanClickOnEnter = False
         Me.btnBerechnen.EvrovanImageKey = Nothing
         Me.btnBerechnen.TabIndex = 120
@@ -164,7 +164,7 @@ Partial Class Lager_VKCheck
         Me.bxAbweichung.EvrovanDataBoundProzentBox = False
         Me.bxAbweichung.EvrovanFormatEnabled = True
         Me.bxAbweichung.EvrovanFormatString = "#,##0.00"
-        Me.bxAbweichung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanFormatValueType_Decimal_GermanStyle
+        Me.bxAbweichung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.bxAbweichung.EvrovanOnFocusCursorOnTextEnd = False
         Me.bxAbweichung.EvrovanOnFocusTextSelected = False
         Me.bxAbweichung.EvrovanProzentAusgabeAktivieren = False

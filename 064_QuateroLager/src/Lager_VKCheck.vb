@@ -17,7 +17,7 @@ Public Class Lager_VKCheck
         ' Without both a dealer and a deviation nothing is calculated, and the grid keeps its
         ' previous rows.
         If UtilString.IsStringLeer(cbxHKZ.Text) Or UtilDouble.NumLeer(bxAbweichung.Text) Then
-            EvrovanMsgBox.Show("Bitte wäheln Sie den Händler und geben die Abweichung in % an", EvrovanMsgBoxStyle.OKOnly)
+            EvrovanMsgBox.Show("Bitte wäheln Sie den Händler und geben die Abweichung in % an", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 
@@ -26,7 +26,7 @@ Public Class Lager_VKCheck
 
         ' Only rows tagged with this program's ProgID are read, and single quotes are doubled so
         ' the id stays one SQL literal.
-        m_SqlRe = Artikel_GlobalVar.SqlConnector.GetDataEdit("SELECT * FROM Lager_EKCheckTMP WHERE ProgID='" & Replace(SharedFunktionen.GetProgId, "'", "''") & "' Order By Bestellnr")
+        m_SqlRe = Artikel.Utilities.Artikel_GlobalVar.SqlConnector.GetDataEdit("SELECT * FROM Lager_EKCheckTMP WHERE ProgID='" & Replace(SharedFunktionen.GetProgId, "'", "''") & "' Order By Bestellnr")
 
         grdArtikel.DataSource = m_SqlRe.DataTable
     End Sub

@@ -97,7 +97,7 @@ Public Class Schnittstellen
 
             clsArtikelUGS.Menge = UtilDouble.NZ(dblBestand)
             ' Each row is appended after the existing entries.
-            clsArtikelUGS.Schreiben(Schreibart.An_Schluss)
+            clsArtikelUGS.Schreiben(Schreibart.Anlegen)
         Catch ex As Exception
             ' A failure on one row is only shown, and the loop goes on with the next row.
             MsgBox(ex.ToString)

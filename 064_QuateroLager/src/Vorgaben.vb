@@ -2,7 +2,7 @@
 ''' Adds nothing. All behaviour comes from VorgabenVerwalten.
 ''' </summary>
 Public Class Vorgaben
-  Inherits Quatero.Artikel.Daten.VorgabenVerwalten
+  Inherits Quatero.Artikel.Suchen.VorgabenVerwalten
 
   Public Sub New(
   )

@@ -195,7 +195,7 @@ Public Class AccessAufrufe
             MsgBox("Fehler bei Laden des Auftrags " & AuftragNr & ": " & ex.Message)
         End Try
         Try
-            objPositionen = objAuftrag.PositionenZuStatus(AuftragStatus, SonstKey)
+            objPositionen = objAuftrag.PositionenZuStatus(AuftragStatus, SonstKey, False)
 
             Try
                 objInsertPoint = objPositionen.Item_LfdNummer(EinfügenVorLfdNummer)
@@ -205,7 +205,7 @@ Public Class AccessAufrufe
             End Try
 
             Try
-                objPositionen.DoozerArtikelImportieren(DoozerHKZ, objInsertPoint)
+                objPositionen.DoozerArtikelImportieren(DoozerHKZ, objInsertPoint, Nothing)
             Catch ex As Exception
                 MsgBox("Fehler bei DoozerImport " & ex.Message)
             End Try
@@ -224,7 +224,7 @@ Public Class AccessAufrufe
         Dim objAuftrag As Datenzugriff.clsProjektauftrag
 
         objAuftrag = New Datenzugriff.clsProjektauftrag(AuftragNr, False)
-        objAuftrag.PositionenZuStatus(AuftragStatus, SonstKey).GleicheBestellnummernZusammenfassen(Datenzugriff.clsBaseAuftragPositionCollection.TypGleicheBestNrZusammenfassenVariante.HKZNrBestellnummer)
+        objAuftrag.PositionenZuStatus(AuftragStatus, SonstKey, False).GleicheBestellnummernZusammenfassen(Datenzugriff.clsBaseAuftragPositionCollection.TypGleicheBestNrZusammenfassenVariante.SortierungHKZBestNr)
 
     End Sub
 
@@ -324,7 +324,7 @@ Public Class AccessAufrufe
         objAdrÄnderungBuchen.SetInfoText("AUFTR_Del", 0, Quelle, "", AuftragNr, True, True, True, True, "Änderung der Adresszuordnung für das Projekt '" & AuftragNr & "'?" & vbCrLf & vbCrLf & "Buchungen...", True)
         objAdrÄnderungBuchen.ShowDialog()
 
-        If objAdrÄnderungBuchen.Result = Basis.Forms.EvrovanMsgBoxResult.Yes Then Return True
+        If objAdrÄnderungBuchen.Result = Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then Return True
 
         Return False
 

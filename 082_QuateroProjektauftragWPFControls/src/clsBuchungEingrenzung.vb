@@ -13,13 +13,22 @@ Public Class clsBuchungEingrenzung
     Inherits Datenzugriff.clsBuchungEingrenzung
     Implements INotifyPropertyChanged
 
+    ''' <summary>
+    ''' The origin kept in Herkunft: 1 order-based, 2 based on Regie positions.
+    ''' </summary>
+    Public Enum EnumEingrenzungHerkunft As Byte
+        Auftrag = 1
+        Angebot = 2
+        Buchung = 2
+    End Enum
+
     Private intAufmassBlattVisibility As Windows.Visibility
     Private blnFirstVisibilityCheck As Boolean = True
     Public ReadOnly Property AufmassVisibility As Windows.Visibility
         Get
-            ' Zulieferung hides the Aufmaß filter whatever MengeAus holds, so the check runs
+            ' The material requirement hides the Aufmaß filter whatever MengeAus holds, so the check runs
             ' before the MengeAus3 test.
-            If Me.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.Zulieferung Then
+            If Me.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.StatusMaterialBedarf Then
                 Return Visibility.Hidden
             End If
             If MengeAus3 Then
@@ -40,11 +49,11 @@ Public Class clsBuchungEingrenzung
                 intAufmassBlattVisibility = Windows.Visibility.Collapsed
                 If AufmassVisibility = Windows.Visibility.Visible Then
                     ' The Aufmaßblatt filter needs the Aufmaß filter to be visible and must not be
-                    ' used for Zulieferung, Auftragseingang or Regie. In every other case it stays
+                    ' used for the material requirement, the offer or the blank form. In every other case it stays
                     ' Collapsed.
-                    If Me.AuftragStatus <> evrovanProjektauftrag.TypAuftragStatus.Zulieferung AndAlso
-                            Me.AuftragStatus <> evrovanProjektauftrag.TypAuftragStatus.Auftragseingang AndAlso
-                            Me.AuftragStatus <> evrovanProjektauftrag.TypAuftragStatus.Regie Then
+                    If Me.AuftragStatus <> evrovanProjektauftrag.TypAuftragStatus.StatusMaterialBedarf AndAlso
+                            Me.AuftragStatus <> evrovanProjektauftrag.TypAuftragStatus.StatusAngebot AndAlso
+                            Me.AuftragStatus <> evrovanProjektauftrag.TypAuftragStatus.StatusBlankett Then
                         intAufmassBlattVisibility = Windows.Visibility.Visible
                     End If
                 End If
@@ -69,13 +78,13 @@ Public Class clsBuchungEingrenzung
     Public ReadOnly Property NachtragKZVisibility As Windows.Visibility
         Get
             ' Nachtrag markers are shown only when at least one has been chosen. In
-            ' Auftragseingang this further needs a SonstKey that names an offer which is a
+            ' an offer this further needs a SonstKey that names an offer which is a
             ' Nachtragsangebot.
             If Datenzugriff.evrovanProjektauftrag.GetStatusFürUnterpos(Me.AuftragStatus) = 40 Then
                 If Me.GewählteNACHTRKZ.Liste.Count > 0 Then
                     Return Windows.Visibility.Visible
                 End If
-            ElseIf Me.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.Auftragseingang AndAlso Me.SonstKey <> "" Then
+            ElseIf Me.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.StatusAngebot AndAlso Me.SonstKey <> "" Then
                 If Me.Projektauftrag.GetAngebot(Me.SonstKey) IsNot Nothing Then
                     If Me.Projektauftrag.GetAngebot(Me.SonstKey).IsNachtragsangebot Then
                         If Me.GewählteNACHTRKZ.Liste.Count > 0 Then
@@ -101,13 +110,13 @@ Public Class clsBuchungEingrenzung
     ''' </summary>
     Private ReadOnly Property ZuschlagGruppen As DataTable
         Get
-            If Me.Herkunft = [Datenzugriff].clsPositionenEingrenzung.eHerkunftEingrenzung.Angebot Then
+            If Me.Herkunft = EnumEingrenzungHerkunft.Angebot Then
                 If objDTZuGr Is Nothing Then
                     ' An offer reads the general surcharge groups, with KleinZuschlag as the
                     ' surcharge.
                     objDTZuGr = Basis.Datenbank.SqlConnect.OpenDataset("SELECT Nummer,Bezeichnung,KleinZuschlag AS Zuschlag,[DM/MIN] FROM ZuschlagGruppen ORDER BY Nummer").Tables(0)
                 End If
-            ElseIf Me.Herkunft = [Datenzugriff].clsPositionenEingrenzung.eHerkunftEingrenzung.Auftrag Then
+            ElseIf Me.Herkunft = EnumEingrenzungHerkunft.Auftrag Then
                 If objDTZuGr Is Nothing Then
                     Dim taZuGr As New Datenzugriff.tblAuftrag_ZuschlaggruppenTableAdapters.Auftrag_ZuschlagGruppenTableAdapter()
                     ' An order reads its own surcharge groups by AuftragNr.
@@ -267,7 +276,7 @@ Public Class clsBuchungEingrenzung
         ' from source 1.
         MyBase.MehrereAngeboteMöglich = False
         Me.Connection = SqlConnect.GetSqlCon
-        Me.Herkunft = [Datenzugriff].clsPositionenEingrenzung.eHerkunftEingrenzung.Angebot
+        Me.Herkunft = EnumEingrenzungHerkunft.Angebot
         Me.ProgID = ProgID
         Me.AuftragNr = AuftragNr
         Me.AuftragStatus = AuftragStatus
@@ -290,7 +299,7 @@ Public Class clsBuchungEingrenzung
     End Sub
     Public Sub New(ByVal Con As SqlClient.SqlConnection, ByVal ProgID As String, ByVal AuftragNr As String, ByVal AuftragStatus As evrovanProjektauftrag.TypAuftragStatus, ByVal SonstKey As String, ByVal MehrereAngeboteMöglich As Boolean, ByVal NurListeLaden As Boolean)
 
-        MyBase.New(Con, ProgID, AuftragNr, AuftragStatus, SonstKey, MehrereAngeboteMöglich, NurListeLaden, Datenzugriff.clsPositionenEingrenzung.eHerkunftEingrenzung.Auftrag)
+        MyBase.New(Con, ProgID, AuftragNr, AuftragStatus, SonstKey, MehrereAngeboteMöglich, NurListeLaden, EnumEingrenzungHerkunft.Auftrag)
 
     End Sub
     Public Sub New()
@@ -315,16 +324,16 @@ Public Class clsBuchungEingrenzung
     Public ReadOnly Property MengeAus1Bezeichnung As String
         Get
             ' The switch runs on the status mapped for sub-positions, while the text uses the
-            ' order's own status. For Kalkulation, Regie and Werkstaetten the SonstKey is added,
+            ' order's own status. For part invoices, credit notes and blank forms the SonstKey is added,
             ' for example "<status text> <SonstKey>".
             Select Case Datenzugriff.evrovanProjektauftrag.GetStatusFürUnterpos(Me.AuftragStatus)
-                Case evrovanProjektauftrag.TypAuftragStatus.Auftragseingang
+                Case evrovanProjektauftrag.TypAuftragStatus.StatusAngebot
                     Return Datenzugriff.evrovanProjektauftrag.AB_GetStringFromStatus(Me.AuftragStatus)
-                Case evrovanProjektauftrag.TypAuftragStatus.Nachtrag
+                Case evrovanProjektauftrag.TypAuftragStatus.StatusAuftragBestätigung
                     Return Datenzugriff.evrovanProjektauftrag.AB_GetStringFromStatus(Me.AuftragStatus)
-                Case evrovanProjektauftrag.TypAuftragStatus.Kalkulation,
-                     evrovanProjektauftrag.TypAuftragStatus.Regie,
-                     evrovanProjektauftrag.TypAuftragStatus.Werkstaetten
+                Case evrovanProjektauftrag.TypAuftragStatus.StatusAbschlagRechnung,
+                     evrovanProjektauftrag.TypAuftragStatus.StatusBlankett,
+                     evrovanProjektauftrag.TypAuftragStatus.StatusGutschrift
                     Return Datenzugriff.evrovanProjektauftrag.AB_GetStringFromStatus(Me.AuftragStatus) + " " + Me.SonstKey
                 Case Else
                     Return ""
@@ -335,15 +344,15 @@ Public Class clsBuchungEingrenzung
         Get
             ' Unlike MengeAus1Bezeichnung, this switches on the unmapped AuftragStatus.
             Select Case Me.AuftragStatus
-                Case evrovanProjektauftrag.TypAuftragStatus.Bestellung,
-                     evrovanProjektauftrag.TypAuftragStatus.Nachtrag,
-                     evrovanProjektauftrag.TypAuftragStatus.Rechnung
+                Case evrovanProjektauftrag.TypAuftragStatus.StatusLieferschein,
+                     evrovanProjektauftrag.TypAuftragStatus.StatusAuftragBestätigung,
+                     evrovanProjektauftrag.TypAuftragStatus.StatusSchlußRechnung
                     Return "Aufmaß"
-                Case evrovanProjektauftrag.TypAuftragStatus.Zulieferung,
-                     evrovanProjektauftrag.TypAuftragStatus.Auftragseingang,
-                     evrovanProjektauftrag.TypAuftragStatus.Kalkulation,
-                     evrovanProjektauftrag.TypAuftragStatus.Regie,
-                     evrovanProjektauftrag.TypAuftragStatus.Werkstaetten
+                Case evrovanProjektauftrag.TypAuftragStatus.StatusMaterialBedarf,
+                     evrovanProjektauftrag.TypAuftragStatus.StatusAngebot,
+                     evrovanProjektauftrag.TypAuftragStatus.StatusAbschlagRechnung,
+                     evrovanProjektauftrag.TypAuftragStatus.StatusBlankett,
+                     evrovanProjektauftrag.TypAuftragStatus.StatusGutschrift
                     Return "Aufmaßspalte"
                 Case Else
                     Return ""

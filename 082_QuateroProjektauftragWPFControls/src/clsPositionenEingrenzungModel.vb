@@ -203,17 +203,17 @@ Public Class clsPositionenEingrenzungModel : Inherits clsBuchungEingrenzung
     Public ReadOnly Property MengeAus2Enabled() As Boolean
         Get
             Select Case AuftragStatus
-                Case evrovanProjektauftrag.TypAuftragStatus.Neu,
-                    evrovanProjektauftrag.TypAuftragStatus.Bestellt,
-                    evrovanProjektauftrag.TypAuftragStatus.Aufmass_offen
+                Case evrovanProjektauftrag.TypAuftragStatus.StatusAngebot,
+                    evrovanProjektauftrag.TypAuftragStatus.StatusMaterialBedarf,
+                    evrovanProjektauftrag.TypAuftragStatus.StatusBlankett
                     Return False
-                Case evrovanProjektauftrag.TypAuftragStatus.Stundeerfassung_abgeschlossen
+                Case evrovanProjektauftrag.TypAuftragStatus.StatusGutschrift
                     Return False
-                Case evrovanProjektauftrag.TypAuftragStatus.Ausgeliefert_komplett
+                Case evrovanProjektauftrag.TypAuftragStatus.StatusLieferschein
                     Return False
-                Case evrovanProjektauftrag.TypAuftragStatus.Ausgeliefert_teilweise,
-                     evrovanProjektauftrag.TypAuftragStatus.Abgerechnet_komplett,
-                     evrovanProjektauftrag.TypAuftragStatus.Abgerechnet_teilweise
+                Case evrovanProjektauftrag.TypAuftragStatus.StatusLieferschein,
+                     evrovanProjektauftrag.TypAuftragStatus.StatusSchlußRechnung,
+                     evrovanProjektauftrag.TypAuftragStatus.StatusAbschlagRechnung
                     Return False
                 Case Else : Return True
             End Select
@@ -231,11 +231,11 @@ Public Class clsPositionenEingrenzungModel : Inherits clsBuchungEingrenzung
             Try
                 If Positionen.AllowEdit Then
                     Select Case AuftragStatus
-                        Case evrovanProjektauftrag.TypAuftragStatus.Neu,
-                             evrovanProjektauftrag.TypAuftragStatus.Bestellt,
-                             evrovanProjektauftrag.TypAuftragStatus.Abgerechnet_komplett, evrovanProjektauftrag.TypAuftragStatus.Abgerechnet_teilweise,
-                             evrovanProjektauftrag.TypAuftragStatus.Ausgeliefert_teilweise,
-                             evrovanProjektauftrag.TypAuftragStatus.Stundeerfassung_abgeschlossen
+                        Case evrovanProjektauftrag.TypAuftragStatus.StatusAngebot,
+                             evrovanProjektauftrag.TypAuftragStatus.StatusMaterialBedarf,
+                             evrovanProjektauftrag.TypAuftragStatus.StatusSchlußRechnung, evrovanProjektauftrag.TypAuftragStatus.StatusAbschlagRechnung,
+                             evrovanProjektauftrag.TypAuftragStatus.StatusLieferschein,
+                             evrovanProjektauftrag.TypAuftragStatus.StatusGutschrift
                             Return True
                         Case Else
                             Return False
@@ -383,13 +383,13 @@ Public Class clsPositionenEingrenzungModel : Inherits clsBuchungEingrenzung
     ''' </summary>
     Private Sub SetEingrenzungNachAufmass()
         Select Case AuftragStatus
-            Case evrovanProjektauftrag.TypAuftragStatus.Neu, evrovanProjektauftrag.TypAuftragStatus.Bestellt
+            Case evrovanProjektauftrag.TypAuftragStatus.StatusAngebot, evrovanProjektauftrag.TypAuftragStatus.StatusMaterialBedarf
                 MyBase.MitEingrenzungAufmass = False
-            Case evrovanProjektauftrag.TypAuftragStatus.Aufmass_offen
+            Case evrovanProjektauftrag.TypAuftragStatus.StatusBlankett
                 MyBase.MitEingrenzungAufmass = False
-            Case evrovanProjektauftrag.TypAuftragStatus.Abgerechnet_komplett
+            Case evrovanProjektauftrag.TypAuftragStatus.StatusSchlußRechnung
                 MyBase.MitEingrenzungAufmass = False
-            Case evrovanProjektauftrag.TypAuftragStatus.Ausgeliefert_teilweise, evrovanProjektauftrag.TypAuftragStatus.Abgerechnet_teilweise
+            Case evrovanProjektauftrag.TypAuftragStatus.StatusLieferschein, evrovanProjektauftrag.TypAuftragStatus.StatusAbschlagRechnung
                 MyBase.MitEingrenzungAufmass = True
             Case Else
                 MyBase.MitEingrenzungAufmass = False
@@ -397,7 +397,7 @@ Public Class clsPositionenEingrenzungModel : Inherits clsBuchungEingrenzung
     End Sub
 
     Public Sub New()
-        MyBase.New(SqlConnect.GetSqlCon, Globals.ProgID, "76&$&", evrovanProjektauftrag.TypAuftragStatus.Bestellt, "", True, False)
+        MyBase.New(SqlConnect.GetSqlCon, Globals.ProgID, "76&$&", evrovanProjektauftrag.TypAuftragStatus.StatusMaterialBedarf, "", True, False)
         MyBase.MitEingrenzungAufmass = True
         MyBase.MitEingrenzungZuschlagGruppe = True
         ReloadEingrenzungen()

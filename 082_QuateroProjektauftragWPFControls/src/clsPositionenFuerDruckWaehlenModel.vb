@@ -24,7 +24,7 @@ Public Class clsPositionenFuerDruckWaehlenModel
     Public Function AnzahlGewählt() As Integer
         AnzahlGewählt = 0
         For Each W As clsWaehlbareAuftragPosition In Positionen
-            If W.Gewaehlt AndAlso W.Data IsNot Nothing AndAlso W.Data.Zeilentyp <> evrovanProjektauftrag.AuftragPositionsarten.Lohnminuten Then
+            If W.Gewaehlt AndAlso W.Data IsNot Nothing AndAlso W.Data.Zeilentyp <> Datenzugriff.evrovanProjektauftrag.AuftragPositionsarten.Z_StundenLohn Then
                 AnzahlGewählt += 1
             End If
         Next
@@ -43,17 +43,17 @@ Public Class clsPositionenFuerDruckWaehlenModel
     Private Function Exec_CmdOk(ByVal obj As Object) As Boolean
         Dim tmp As New TmpDruck_PosWahl_WPFTableAdapter
         Using tmp
-            tmp.DeleteByProgID_AuftragNr_Status_SonstKey(Globals.ProgID, Projektauftrag.AuftragNr, QuellPositionen.AuftragStatus, QuellPositionen.SonstKey)
+            tmp.DeleteByProgID_AuftragNr_Status_SonstKey(App.Globals.ProgID, Projektauftrag.AuftragNr, QuellPositionen.AuftragStatus, QuellPositionen.SonstKey)
             For Each W As clsWaehlbareAuftragPosition In Positionen
                 If W.Gewaehlt Then
-                    tmp.Insert(Globals.ProgID, Projektauftrag.AuftragNr, QuellPositionen.AuftragStatus, QuellPositionen.SonstKey, W.Data.LfdNummer)
+                    tmp.Insert(App.Globals.ProgID, Projektauftrag.AuftragNr, QuellPositionen.AuftragStatus, QuellPositionen.SonstKey, W.Data.LfdNummer)
                 End If
             Next
         End Using
         Return True
     End Function
 
-    Public Sub New(ByVal PJ As clsProjektauftrag, ByVal AuftragStatus As evrovanProjektauftrag.TypAuftragStatus, ByVal SonstKey As String)
+    Public Sub New(ByVal PJ As clsProjektauftrag, ByVal AuftragStatus As Datenzugriff.evrovanProjektauftrag.TypAuftragStatus, ByVal SonstKey As String)
 
         Dim Pos As clsPositionCollection = CType(PJ.PositionenZuStatus(AuftragStatus, SonstKey, False), clsPositionCollection)
         QuellPositionen = Pos
@@ -65,7 +65,7 @@ Public Class clsPositionenFuerDruckWaehlenModel
         Next
 
         Using tmp As New TmpDruck_PosWahl_WPFTableAdapter
-            tmp.DeleteByProgID_AuftragNr_Status_SonstKey(Globals.ProgID, Projektauftrag.AuftragNr, QuellPositionen.AuftragStatus, QuellPositionen.SonstKey)
+            tmp.DeleteByProgID_AuftragNr_Status_SonstKey(App.Globals.ProgID, Projektauftrag.AuftragNr, QuellPositionen.AuftragStatus, QuellPositionen.SonstKey)
         End Using
     End Sub
 

@@ -40,7 +40,7 @@ Public Class clsPreisProLohnminKalkModel
         RaiseEvent CallPropertyChanged(Me, New PropertyChangedEventArgs(Name))
     End Sub
 
-    Public Sub New(ByVal Con As Data.SqlClient.SqlConnection)
+    Public Sub New(ByVal Con As System.Data.SqlClient.SqlConnection)
         MyBase.New()
 
         AuswahlListView = Nothing

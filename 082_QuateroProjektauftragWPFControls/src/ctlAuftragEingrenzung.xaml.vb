@@ -171,11 +171,11 @@ Partial Public Class ctlAuftragEingrenzung
                Me.RadioButtonLS.IsEnabled = True
 
                Select Case AuftragStatus
-                   Case TypAuftragStatus.AB_eingegangen, TypAuftragStatus.AB_Regie
+                   Case TypAuftragStatus.RegieAuftrag, TypAuftragStatus.RegieArbeitsauftrag
                        Me.RadioButtonAufmaß.Content = "Aufmaßspalte"
 
                        Me.RadioButtonLS.IsEnabled = False
-                   Case TypAuftragStatus.Aufmaß, TypAuftragStatus.Aufmaßkontrolle, TypAuftragStatus.Unterbeauftragung
+                   Case TypAuftragStatus.RegieLieferschein, TypAuftragStatus.RegieWartungsauftrag, TypAuftragStatus.RegieKulanz
                        Me.RadioButtonAufmaß.Content = "Aufmaß"
                        ' If this option is already checked, its Checked event does not fire
                        ' again, so the Aufmaß rows are shown here. A null IsChecked counts as
@@ -184,12 +184,12 @@ Partial Public Class ctlAuftragEingrenzung
                            Me.SetAufmaßAnzeige(System.Windows.Visibility.Visible)
                        End If
 
-                   Case TypAuftragStatus.Sammelrechnung, TypAuftragStatus.Rechnung
+                   Case TypAuftragStatus.RegieSammelrechnung, TypAuftragStatus.RegieRechnung
                        Me.RadioButtonAufmaß.Content = "Aufmaßspalte"
 
                        Me.RadioButtonLS.IsEnabled = False
 
-                   Case TypAuftragStatus.BuchhalterischAbgeschlossen
+                   Case TypAuftragStatus.Archiv
                        Me.RadioButtonAufmaß.IsEnabled = False
 
                        Me.RadioButtonLS.IsEnabled = False

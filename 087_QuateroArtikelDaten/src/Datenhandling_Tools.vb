@@ -4,6 +4,7 @@ Imports Quatero.Basis.Forms
 
 #Disable Warning IDE1006 ' Namensformat ist nicht zulässig.
 Public Class Datenhandling_Tools
+    Inherits Artikel_SqlConnector
 
 
     Public Enum LeseArt

@@ -165,7 +165,7 @@ Partial Public Class IntellisenseListBox
 
         ' strTemp holds the text before the caret; lngPos is the caret as a 1-based string
         ' position.
-        strTemp = Left(objParentRTFControl.Text, objParentRTFControl.SelectionStart)
+        strTemp = Microsoft.VisualBasic.Left(objParentRTFControl.Text, objParentRTFControl.SelectionStart)
         lngPos = objParentRTFControl.SelectionStart + 1
 
         ' At the start of the text there is no word to replace.
@@ -231,7 +231,7 @@ Partial Public Class IntellisenseListBox
         Dim lngPos As Integer
         Dim lngPosOrg As Integer
 
-        strTemp = Left(objParentRTFControl.Text, objParentRTFControl.SelectionStart)
+        strTemp = Microsoft.VisualBasic.Left(objParentRTFControl.Text, objParentRTFControl.SelectionStart)
         lngPos = objParentRTFControl.SelectionStart + 1
 
 

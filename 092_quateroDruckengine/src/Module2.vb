@@ -200,11 +200,11 @@ Public Class evrovanMahnungenDrucken
                                 ElseIf rowAktuell("RechnungVon") = 1 Then
                                     'Projektauftrag
                                     If objProjektAuftrag Is Nothing OrElse objProjektAuftrag.AuftragNr <> rowAktuell("VorgNr") Then
-                                        objProjektAuftrag = New clsProjektauftrag(rowAktuell("VorgNr"))
+                                        objProjektAuftrag = New clsProjektauftrag(CStr(rowAktuell("VorgNr")))
                                     End If
                                     'Schlussrechnungen
                                     If objProjektAuftrag.RechnungNr = rowAktuell("RechNr") Then
-                                        Dim objAuftragAdrRow As clsAuftragAdresse = objProjektAuftrag.CreateAdressObject(4, Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.Auftrag_Vorgang, "")
+                                        Dim objAuftragAdrRow As clsAuftragAdresse = objProjektAuftrag.CreateAdressObject(4, Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.StatusAuftragBestätigung, "")
                                         If objPrimaryAdressDaten Is Nothing Then
                                             objPrimaryAdressDaten = objAuftragAdrRow
                                             objAdressProviderBase.objAuftragAdrRow = objAuftragAdrRow.Row
@@ -325,12 +325,12 @@ Public Class evrovanMahnungenDrucken
                             '-----------------------------------------PROJEKTAUFTRAG-----------------------------------------
                             If Quatero.Basis.evrovanProjektauftrag.AuftragExist(row("VorgNr")) Then
                                 'Projektauftrag
-                                objProjektAuftrag = New clsProjektauftrag(row("VorgNr"))
+                                objProjektAuftrag = New clsProjektauftrag(CStr(row("VorgNr")))
                                 ' This is the same split as in the multi-invoice path: the final
                                 ' invoice takes the order's address 4 and a partial invoice takes
                                 ' its own address 4.
                                 If objProjektAuftrag.RechnungNr = row("RechNr") Then 'zugeordneter Rechnung bereits der Auswahl-Adressdaten
-                                    Dim objAuftragAdrRow As clsAuftragAdresse = objProjektAuftrag.CreateAdressObject(4, Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.Auftrag_Vorgang, "")
+                                    Dim objAuftragAdrRow As clsAuftragAdresse = objProjektAuftrag.CreateAdressObject(4, Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.StatusAuftragBestätigung, "")
                                     objAdressProviderBase.objAuftragAdrRow = objAuftragAdrRow.Row
                                     objAdressProviderBase.strVertretenDurch = objAuftragAdrRow.VertretenDurch
                                     objAdressProviderBase.zuHänden = objAuftragAdrRow.ZuHaenden
@@ -427,7 +427,7 @@ Partial Public Class clsProjektauftragAdresse1LLProvider
         Dim Ds As New DataSet
 
         ' Address 1 comes from the AnschriftAuftraggeber row of the order.
-        objAuftragAdrRow = GetAuftrag_AdrRow(AuftragNr, AuftragStatus, SonstKey, Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypAuftragAdresse.AnschriftAuftraggeber)
+        objAuftragAdrRow = GetAuftrag_AdrRow(AuftragNr, AuftragStatus, SonstKey, Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypAuftragAdresse.cAuftragAdrGruppe_AG)
 
         ' The address number is taken over only when an AnschriftAuftraggeber row was found.
         ' Otherwise it is not set here.
@@ -551,7 +551,7 @@ Public Class clsProjektauftragAdresse2LLProvider
     Public Sub SetAuftragNr(ByVal AuftragNr As String, ByVal AuftragStatus As Integer, ByVal SonstKey As String)
 
         ' Address 2 comes from the ZusatzAdresse row of the order.
-        objAuftragAdrRow = clsProjektauftragAdresse1LLProvider.GetAuftrag_AdrRow(AuftragNr, AuftragStatus, SonstKey, Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypAuftragAdresse.ZusatzAdresse)
+        objAuftragAdrRow = clsProjektauftragAdresse1LLProvider.GetAuftrag_AdrRow(AuftragNr, AuftragStatus, SonstKey, Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypAuftragAdresse.cAuftragAdrGruppe_Adresse2)
 
         If Not objAuftragAdrRow Is Nothing Then SetAdrNummer(objAuftragAdrRow.AdrGruppe, objAuftragAdrRow.AdrNummer)
 
@@ -635,7 +635,7 @@ Public Class clsProjektauftragAdresse3LLProvider
     Public Sub SetAuftragNr(ByVal AuftragNr As String, ByVal AuftragStatus As Integer, ByVal SonstKey As String)
 
         ' Address 3 comes from the RechnungsAnschrift row of the order.
-        objAuftragAdrRow = clsProjektauftragAdresse1LLProvider.GetAuftrag_AdrRow(AuftragNr, AuftragStatus, SonstKey, Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypAuftragAdresse.RechnungsAnschrift)
+        objAuftragAdrRow = clsProjektauftragAdresse1LLProvider.GetAuftrag_AdrRow(AuftragNr, AuftragStatus, SonstKey, Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypAuftragAdresse.cAuftragAdrGruppe_Adresse3)
 
         If Not objAuftragAdrRow Is Nothing Then SetAdrNummer(objAuftragAdrRow.AdrGruppe, objAuftragAdrRow.AdrNummer)
 
@@ -700,7 +700,7 @@ Public Class clsProjektauftragAdresse4LLProvider
 
         ' Address 4 comes from the AuftragsAnschrift row of the order. Attention line and
         ' representative are read from the Auftrag row.
-        objAuftragAdrRow = clsProjektauftragAdresse1LLProvider.GetAuftrag_AdrRow(AuftragNr, AuftragStatus, SonstKey, Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypAuftragAdresse.AuftragsAnschrift)
+        objAuftragAdrRow = clsProjektauftragAdresse1LLProvider.GetAuftrag_AdrRow(AuftragNr, AuftragStatus, SonstKey, Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypAuftragAdresse.cAuftragAdrGruppe_Adresse4)
 
         Dim Ds As DataSet
         Ds = OpenDataset("SELECT Auftrag.VertretenDurch_Anschrift,Auftrag.zuHänden_Anschrift, Projekte.AdrAuftragAnschrift " &

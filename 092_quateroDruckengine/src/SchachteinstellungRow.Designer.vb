@@ -43,7 +43,7 @@ Partial Class SchachteinstellungRow
         Me.VonExemplar.EvrovanDataBoundProzentBox = False
         Me.VonExemplar.EvrovanFormatEnabled = False
         Me.VonExemplar.EvrovanFormatString = "#,##0.00"
-        Me.VonExemplar.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.scbInteger
+        Me.VonExemplar.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.VonExemplar.EvrovanOnFocusCursorOnTextEnd = False
         Me.VonExemplar.EvrovanOnFocusTextSelected = False
         Me.VonExemplar.EvrovanProzentAusgabeAktivieren = False
@@ -60,7 +60,7 @@ Partial Class SchachteinstellungRow
         Me.BisExemplar.EvrovanDataBoundProzentBox = False
         Me.BisExemplar.EvrovanFormatEnabled = False
         Me.BisExemplar.EvrovanFormatString = "#,##0.00"
-        Me.BisExemplar.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.scbInteger
+        Me.BisExemplar.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.BisExemplar.EvrovanOnFocusCursorOnTextEnd = False
         Me.BisExemplar.EvrovanOnFocusTextSelected = False
         Me.BisExemplar.EvrovanProzentAusgabeAktivieren = False
@@ -121,7 +121,7 @@ Partial Class SchachteinstellungRow
         Me.cmdDelete.Location = New System.Drawing.Point(564, -1)
         Me.cmdDelete.Name = "cmdDelete"
         Me.cmdDelete.Size = New System.Drawing.Size(26, 24)
-        Me.cmdDelete.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.cmdDelete.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdDelete.EvrovanClickOnEnter = False
         Me.cmdDelete.EvrovanImageKey = "Loeschen"
         Me.cmdDelete.TabIndex = 7

@@ -1160,7 +1160,7 @@ Public Class clsBaseAdressenLLProvider
     Public Overridable Sub SetAdrNummer(ByVal AdrGruppe As Byte, ByVal AdrNummer As Integer)
         Dim adrUserDef As Quatero.Basis.DataSets.tblAdressenUserdef.AdressenUserdefDataTable
         Dim adrDt As New Quatero.Projektauftrag.Datenzugriff.tblAdressenTableAdapters.AdressenTableAdapter
-        Dim adr As Quatero.Projektauftrag.Datenzugriff.tblAdressen.AdressenDataTable
+        Dim adr As Quatero.Basis.DataSets.tblAdressen.AdressenDataTable
         adr = adrDt.GetDataBy(AdrGruppe, AdrNummer)
         If adr.Rows.Count > 0 Then objAdrRow = adr.Rows(0)
         adrDt = Nothing

@@ -274,8 +274,8 @@ Public Class clsBaseDruckerSchacht
         ' The template number is matched against the FormNummer column, and the form number
         ' against FormStatus.
         tblData = OpenDataset(objDBConnect, "SELECT * FROM Auftrag_Formular_Neu WHERE FormNummer=" & Me.VorlageNr & " AND FormStatus=" & FormNummer)
-        ProgVars.AddDebug(TypDebugMeldungsArt.Entwickler, "LoadDruckForm FormNummer=" & VorlageNr & " AND FormStatus=" & FormNummer)
-        ProgVars.AddDebug(TypDebugMeldungsArt.Entwickler, GetConnectionString)
+        ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, "LoadDruckForm FormNummer=" & VorlageNr & " AND FormStatus=" & FormNummer)
+        ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, GetConnectionString)
 
 
         If tblData.Tables(0).Rows.Count > 0 Then
@@ -481,7 +481,7 @@ Fehler:
         End If
     End Function
     Friend Function FindSchachtInfo(ByVal Exemplar As Integer, ByVal DruckSeite As Integer) As Boolean
-        ProgVars.AddDebug(TypDebugMeldungsArt.EntwicklerDetail, "=>FindSchachtInfo (" & Exemplar & "," & DruckSeite & ")")
+        ProgVars.AddDebug(TypDebugMeldungsArt.SuperDetail, "=>FindSchachtInfo (" & Exemplar & "," & DruckSeite & ")")
         Schachteinstellungen.Reset()
         Dim objPrinter As clsExemplarSchachtSteuerung
 
@@ -492,13 +492,13 @@ Fehler:
             If objPrinter.VonExemplar <= Exemplar And Exemplar <= objPrinter.BisExemplar And objPrinter.VonSeite <= DruckSeite And DruckSeite <= objPrinter.BisSeite Then
                 ' Etwas unsauber: Der aktuelle Eintrag ist nun gleich der gefundene
                 objCurSchachtInfo = objPrinter
-                ProgVars.AddDebug(TypDebugMeldungsArt.EntwicklerDetail, "gefundener Drucker : " & objPrinter.Druckername)
-                ProgVars.AddDebug(TypDebugMeldungsArt.EntwicklerDetail, "ermittelter Schacht: " & objPrinter.Schacht.SchachtName)
-                ProgVars.AddDebug(TypDebugMeldungsArt.EntwicklerDetail, "FindSchachtInfo liefert True=>")
+                ProgVars.AddDebug(TypDebugMeldungsArt.SuperDetail, "gefundener Drucker : " & objPrinter.Druckername)
+                ProgVars.AddDebug(TypDebugMeldungsArt.SuperDetail, "ermittelter Schacht: " & objPrinter.Schacht.SchachtName)
+                ProgVars.AddDebug(TypDebugMeldungsArt.SuperDetail, "FindSchachtInfo liefert True=>")
                 Return True
             End If
         Next
-        ProgVars.AddDebug(TypDebugMeldungsArt.EntwicklerDetail, "FindSchachtInfo liefert False=>")
+        ProgVars.AddDebug(TypDebugMeldungsArt.SuperDetail, "FindSchachtInfo liefert False=>")
         Return False
     End Function
 

@@ -157,7 +157,7 @@ Public Class clsBaseLLDatenProvider
         intCurLineDetails += 1
     End Sub
 
-    Public Property VorschauAnsichtOptionen As TypPreviewAnzeigeOptionen = (TypPreviewAnzeigeOptionen.ThumbNails Or TypPreviewAnzeigeOptionen.Suchen Or TypPreviewAnzeigeOptionen.Drucken Or TypPreviewAnzeigeOptionen.Zoom Or TypPreviewAnzeigeOptionen.Seitenzahl Or TypPreviewAnzeigeOptionen.Exportieren)
+    Public Property VorschauAnsichtOptionen As TypPreviewAnzeigeOptionen = (TypPreviewAnzeigeOptionen.SeitenNavButtons Or TypPreviewAnzeigeOptionen.SeitenNavButtons Or TypPreviewAnzeigeOptionen.Drucken Or TypPreviewAnzeigeOptionen.Einstellungen Or TypPreviewAnzeigeOptionen.SeiteXvonY Or TypPreviewAnzeigeOptionen.Speichern)
 
 #Region "Formularparameter"
 
@@ -168,11 +168,11 @@ Public Class clsBaseLLDatenProvider
     Public Sub SetLLLetzterFormularWert(VarName As String, Wert As String)
         If objColFormWerte Is Nothing Then
             objColFormWerte = New Collection
-            ProgVars.AddDebug(TypDebugMeldungsArt.IntellisenseDebug, "New objColFormWerte ")
+            ProgVars.AddDebug(TypDebugMeldungsArt.SuperDetail, "New objColFormWerte ")
         End If
         If Trim(VarName) <> "" Then
             Try
-                ProgVars.AddDebug(TypDebugMeldungsArt.IntellisenseDebug, Ausgabebezeichnung & ".SetLLLetzterFormularWert " & VarName & "=" & Wert)
+                ProgVars.AddDebug(TypDebugMeldungsArt.SuperDetail, Ausgabebezeichnung & ".SetLLLetzterFormularWert " & VarName & "=" & Wert)
                 objColFormWerte.Remove("K" & VarName)
             Catch ex As Exception
             End Try
@@ -183,7 +183,7 @@ Public Class clsBaseLLDatenProvider
     Public Function GetLLLetzterFormularWert(VarName As String) As String
         If Trim(VarName) <> "" Then
             Try
-                ProgVars.AddDebug(TypDebugMeldungsArt.IntellisenseDebug, Ausgabebezeichnung & ".GetLLLetzterFormularWert " & VarName & "=" & objColFormWerte.Item("K" & VarName)(1))
+                ProgVars.AddDebug(TypDebugMeldungsArt.SuperDetail, Ausgabebezeichnung & ".GetLLLetzterFormularWert " & VarName & "=" & objColFormWerte.Item("K" & VarName)(1))
                 Return objColFormWerte.Item("K" & VarName)(1)
             Catch ex As Exception
                 Return ""
@@ -197,20 +197,20 @@ Public Class clsBaseLLDatenProvider
         Dim V As String()
 
         If Not objColFormWerte Is Nothing AndAlso objColFormWerte.Count > 0 Then
-            ProgVars.AddDebug(TypDebugMeldungsArt.IntellisenseDebug, ">>LLFormularWerteÜbergeben")
-            ProgVars.AddDebug(TypDebugMeldungsArt.IntellisenseDebug, "Formwerte vorhanden")
+            ProgVars.AddDebug(TypDebugMeldungsArt.SuperDetail, ">>LLFormularWerteÜbergeben")
+            ProgVars.AddDebug(TypDebugMeldungsArt.SuperDetail, "Formwerte vorhanden")
             ReDim V(2)
             For Each V In objColFormWerte
                 Try
-                    ProgVars.AddDebug(TypDebugMeldungsArt.IntellisenseDebug, "SetVariable: " & V(0) & "=" & V(1))
+                    ProgVars.AddDebug(TypDebugMeldungsArt.SuperDetail, "SetVariable: " & V(0) & "=" & V(1))
                 Catch ex As Exception
-                    ProgVars.AddDebug(TypDebugMeldungsArt.IntellisenseDebug, ex.Message)
+                    ProgVars.AddDebug(TypDebugMeldungsArt.SuperDetail, ex.Message)
                 End Try
                 Datenempfänger.SetVariable(V(0), V(1), "", False, False)
             Next
-            ProgVars.AddDebug(TypDebugMeldungsArt.IntellisenseDebug, "LLFormularWerteÜbergeben>>")
+            ProgVars.AddDebug(TypDebugMeldungsArt.SuperDetail, "LLFormularWerteÜbergeben>>")
         ElseIf Not ProgVars() Is Nothing Then
-            ProgVars.AddDebug(TypDebugMeldungsArt.IntellisenseDebug, "keine Formwerte vorhanden" & " - " & Ausgabebezeichnung)
+            ProgVars.AddDebug(TypDebugMeldungsArt.SuperDetail, "keine Formwerte vorhanden" & " - " & Ausgabebezeichnung)
         End If
     End Sub
 
@@ -708,7 +708,7 @@ Public Class clsBaseLLDatenProvider
         SCM = New SqlClient.SqlCommand
         SCN = New SqlClient.SqlConnection(SqlConnect.GetConnectionString)
 
-        ProgVars.AddDebug(TypDebugMeldungsArt.IntellisenseDebug, "->Ausstattung " & e.Parameter1 & "," & e.Parameter2 & IIf(e.Parameter3 Is Nothing, "", "," & e.Parameter3))
+        ProgVars.AddDebug(TypDebugMeldungsArt.SuperDetail, "->Ausstattung " & e.Parameter1 & "," & e.Parameter2 & IIf(e.Parameter3 Is Nothing, "", "," & e.Parameter3))
         e.ResultType = LlParamType.String
         e.ResultValue = ""
         If e.Parameter1.ToString <> "" Then
@@ -748,12 +748,12 @@ Public Class clsBaseLLDatenProvider
                     SCM.ExecuteNonQuery()
                     e.ResultValue = SCM.Parameters("@Feld").Value.ToString
                 Catch ex As Exception
-                    ProgVars.AddDebug(TypDebugMeldungsArt.VariablenDebug, "Ausstattung " & e.Parameter1 & "," & e.Parameter2 & IIf(e.Parameter3 Is Nothing, "", "," & e.Parameter3) & ex.Message)
+                    ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, "Ausstattung " & e.Parameter1 & "," & e.Parameter2 & IIf(e.Parameter3 Is Nothing, "", "," & e.Parameter3) & ex.Message)
                     e.ResultValue = ""
                 End Try
             End If
         End If
-        ProgVars.AddDebug(TypDebugMeldungsArt.IntellisenseDebug, "Ausstattung->")
+        ProgVars.AddDebug(TypDebugMeldungsArt.SuperDetail, "Ausstattung->")
     End Sub
 
     Private Sub VertragZuAusstattung_Evaluate(ByVal sender As Object, ByVal e As EvaluateFunctionEventArgs) Handles objVertragZuAusstattung.EvaluateFunction
@@ -854,7 +854,7 @@ Public Class clsBaseLLDatenProvider
 
         C = New SqlClient.SqlConnection(SqlConnect.GetConnectionString)
         SCM = New SqlClient.SqlCommand
-        ProgVars.AddDebug(TypDebugMeldungsArt.IntellisenseDebug, "->Messwert(" & e.Parameter1 & ")")
+        ProgVars.AddDebug(TypDebugMeldungsArt.SuperDetail, "->Messwert(" & e.Parameter1 & ")")
 
         e.ResultType = LlParamType.String
         e.ResultValue = ""
@@ -886,7 +886,7 @@ Public Class clsBaseLLDatenProvider
             End Try
             C.Close()
         End If
-        ProgVars.AddDebug(TypDebugMeldungsArt.IntellisenseDebug, "Messwert->")
+        ProgVars.AddDebug(TypDebugMeldungsArt.SuperDetail, "Messwert->")
     End Sub
 
     Private Sub AnlageVertragsdaten_Evaluate(ByVal sender As Object, ByVal e As EvaluateFunctionEventArgs) Handles objAnlageVertragsdaten.EvaluateFunction
@@ -1255,7 +1255,7 @@ Public Class clsBaseLLDatenProvider
             DatenEmpfänger.SetVariableMitEingabe("Druckdatum +", "", "<Druckdatum+", True, True, "0", ">")
             DatenEmpfänger.SetVariableMitEingabe("Druckdatum -", "", "<Druckdatum-", True, True, "0", ">")
             For i = 1 To 7
-                HilfeStr = Switch(i = 1, "Mo", i = 2, "Di", i = 3, "Mi", i = 4, "Do", i = 5, "Fr", i = 6, "Sa", i = 7, "So")
+                HilfeStr = Microsoft.VisualBasic.Switch(i = 1, "Mo", i = 2, "Di", i = 3, "Mi", i = 4, "Do", i = 5, "Fr", i = 6, "Sa", i = 7, "So")
                 DatenEmpfänger.SetVariableMitEingabe("Druckdatum_" & HilfeStr & " +", "", "<Druckdatum_" & HilfeStr & "+", True, True, "0", ">")
                 DatenEmpfänger.SetVariableMitEingabe("Druckdatum_" & HilfeStr & " -", "", "<Druckdatum_" & HilfeStr & "-", True, True, "0", ">")
             Next
@@ -1398,7 +1398,7 @@ Public Class clsBaseLLDatenProvider
                             DatenEmpfänger.SetField(tmpDataCol.ColumnName, DesignData.Field_GetDefaultWert(tmpDataCol))
 
                         Else
-                            If tmpDataCol.DataType.Name = "DateTime" AndAlso DesignData.Field_DesignType(tmpDataCol.ColumnName) = Interfaces.Datentypen.TypLipsType.etDatum Then
+                            If tmpDataCol.DataType.Name = "DateTime" AndAlso DesignData.Field_DesignType(tmpDataCol.ColumnName) = LlFieldType.Date Then
                                 DatenEmpfänger.SetField(tmpDataCol.ColumnName, Format(RecDat.Item(tmpDataCol.ColumnName), "dd.MM.yyyy"))
                             Else
                                 DatenEmpfänger.SetField(tmpDataCol.ColumnName, RecDat.Item(tmpDataCol.ColumnName))

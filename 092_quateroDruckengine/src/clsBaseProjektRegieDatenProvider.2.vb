@@ -236,7 +236,7 @@ Partial Public MustInherit Class clsBaseProjektRegieDatenProvider
         'EvaluateVariblesandFunctions aufgerufen wird. Dann kann die 3. Funktion zu einer Exception führen
         'Grund unbekannt. Deshalb immer neue Connection aufbauen.
         Dim SQLCon As New System.Data.SqlClient.SqlConnection(quatero.Basis.Datenbank.SqlConnect.GetConnectionString())
-        ProgVars.AddDebug(quatero.DebugOutput.TypDebugMeldungsArt.Debug_Level_3, "->AdrTelefonKontakt(" & e.Parameter1 & "," & e.Parameter2 & If(e.Parameter3 Is Nothing, "", "," & e.Parameter3) & ")")
+        ProgVars.AddDebug(quatero.DebugOutput.TypDebugMeldungsArt.SuperDetail, "->AdrTelefonKontakt(" & e.Parameter1 & "," & e.Parameter2 & If(e.Parameter3 Is Nothing, "", "," & e.Parameter3) & ")")
         SQLCon.Open()
         e.ResultType = LlParamType.String
         ' The result is preset to an empty string, so a missing row, a null value or any
@@ -261,7 +261,7 @@ Partial Public MustInherit Class clsBaseProjektRegieDatenProvider
         ' Close sits after the Try block, so it still runs when a query inside the Try fails.
         ' A failure in Open itself escapes this handler.
         SQLCon.Close()
-        ProgVars.AddDebug(quatero.DebugOutput.TypDebugMeldungsArt.Debug_Level_3, "AdrTelefonKontakt->")
+        ProgVars.AddDebug(quatero.DebugOutput.TypDebugMeldungsArt.SuperDetail, "AdrTelefonKontakt->")
     End Sub
 #End Region
 

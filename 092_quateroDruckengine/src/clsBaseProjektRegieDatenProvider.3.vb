@@ -61,7 +61,7 @@ Partial Public MustInherit Class clsBaseProjektRegieDatenProvider
             intMWSTArt = value
             ' Paragraph13b switches Paragraph13Rechnung on, but no other value ever switches
             ' it off again.
-            If value = Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypMWSTArt.Paragraph13b Then
+            If value = Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypMWSTArt.RechnungParagraph13 Then
                 Paragraph13Rechnung = True
             End If
         End Set

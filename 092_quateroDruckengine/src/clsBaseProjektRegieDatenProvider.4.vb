@@ -217,7 +217,7 @@ Partial Public MustInherit Class clsBaseProjektRegieDatenProvider
         DatenEmpfänger.SetVariable("Gesamt.Gesamt.MwSt", LohnGesamtDW_VorABRech.MWST _
             + StundenlohnGesamtDW_VorABRech.MWST _
             + MaterialGesamtDW_VorABRech.MWST + SonderleistungGesamtDW_VorABRech.MWST, , True)
-        DatenEmpfänger.SetVariable("Projektbezeichnung", Projektbezeichnung, , True, True, True)
+        DatenEmpfänger.SetVariable("Projektbezeichnung", Projektbezeichnung, "", True, True, True)
         ' The rate is passed as text with two decimals in the current culture, e.g. 2 gives
         ' "2.00".
         DatenEmpfänger.SetVariable("SkontoSatz", Format(SkontoSatz, "0.00"), "<SkontoSatz>", False, True, False)

@@ -419,7 +419,7 @@ Partial Public MustInherit Class clsBaseProjektRegieDatenProvider
             If m_strCurZeilentyp <> "Leerzeile" Then
                 If LeerzeilenZwischenPositionen > 0 And Not LeereSeite Then
                     If m_blnInPaket Then
-                        ProgVars.AddDebug(TypDebugMeldungsArt.LogFileDebugMeldung, LeerzeilenZwischenPositionen & " Leerzeilen in einem paket ausgeben") '09.08.2011
+                        ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, LeerzeilenZwischenPositionen & " Leerzeilen in einem paket ausgeben") '09.08.2011
                     End If
 
                     ' '//04 Es wurde eine Leerzeile bestimmt, dann ausgeben

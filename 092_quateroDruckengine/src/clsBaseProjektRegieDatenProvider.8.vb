@@ -45,11 +45,17 @@ Partial Public MustInherit Class clsBaseProjektRegieDatenProvider
     End Sub
 
     ''' <summary>
+    ''' For a provider built without a form: nothing is set up.
+    ''' </summary>
+    Protected Sub New()
+    End Sub
+
+    ''' <summary>
     ''' Joins the pieces in order. The result is RTF as soon as one piece is RTF, otherwise
     ''' plain text. The array needs at least one element, because Anhängen(0) is read on both
     ''' paths.
     ''' </summary>
-    Public Shared Function ConcatStrings(Anhängen() As String) As String
+    Public Shared Function ConcatStrings(ParamArray Anhängen() As String) As String
         'Die Funktion verbindet Strings, die als Array übergeben werden.
         'Ist einer der Strings RTF-Text, werden alle Strings als RTF verbunden
         Dim intIndex As Integer
@@ -583,17 +589,17 @@ Partial Public MustInherit Class clsBaseProjektRegieDatenProvider
             ' A customer address is attached only for a positive address number. The same rule
             ' applies to the site address, which is also read from the customer group.
             If objAdr1.Nummer > 0 Then
-                objDebitor.AdrKunde = New Quatero.Adressen.Allgemein.Adresse(objAdr1.Nummer, Quatero.Adressen.Allgemein.AdrGruppe.Kunden)
+                objDebitor.AdrKunde = New Quatero.Adressen.Allgemein.Adresse(objAdr1.Nummer, Quatero.Adressen.Allgemein.AdrGruppe.Kunde)
                 objDebitor.AdrKunde.Nachlesen()
             End If
             If objAdr3.Nummer > 0 Then
-                objDebitor.AdrBaustelle = New Quatero.Adressen.Allgemein.Adresse(objAdr3.Nummer, Quatero.Adressen.Allgemein.AdrGruppe.Kunden)
+                objDebitor.AdrBaustelle = New Quatero.Adressen.Allgemein.Adresse(objAdr3.Nummer, Quatero.Adressen.Allgemein.AdrGruppe.Kunde)
                 objDebitor.AdrBaustelle.Nachlesen()
             End If
             ' Statuses are matched against the line-type constants by value (for example, 20
             ' gives Angebot, 50 Lieferschein, and 60 or 70 Rechnung). Statuses such as 90 or
             ' 100 match no case and leave DokumentTyp and DokumentTypNummer unset.
-            Select Case AuftragStatus
+            Select Case CInt(AuftragStatus)
                 Case Z_Los
                     objDebitor.DokumentTyp = Quatero.Docbox.Allgemein.StrukturBase.DebitorDokumentenTyp.Angebot
                     objDebitor.DokumentTypNummer = SonstKey
@@ -610,10 +616,10 @@ Partial Public MustInherit Class clsBaseProjektRegieDatenProvider
                     objDebitor.DokumentTyp = Quatero.Docbox.Allgemein.StrukturBase.DebitorDokumentenTyp.Blankett
                     objDebitor.DokumentTypNummer = SonstKey
                 Case Z_HauptAbschnitt
-                    objDebitor.DokumentTyp = Quatero.Docbox.Allgemein.StrukturBase.DebitorDokumentenTyp.Auftrag
+                    objDebitor.DokumentTyp = Quatero.Docbox.Allgemein.StrukturBase.DebitorDokumentenTyp.Baustellenauftrag
                     objDebitor.DokumentTypNummer = SonstKey
                 Case Z_Abschnitt
-                    objDebitor.DokumentTyp = Quatero.Docbox.Allgemein.StrukturBase.DebitorDokumentenTyp.Materialbedarf
+                    objDebitor.DokumentTyp = Quatero.Docbox.Allgemein.StrukturBase.DebitorDokumentenTyp.Materialbedarfsliste
                     objDebitor.DokumentTypNummer = SonstKey
             End Select
             ' A failed archive call shows a message box and returns False, and the PDF stays

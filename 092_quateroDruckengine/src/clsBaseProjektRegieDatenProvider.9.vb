@@ -97,11 +97,11 @@ Partial Public MustInherit Class clsBaseProjektRegieDatenProvider
                 If Prefix = "Adresse1" Then
                     ' For Adresse1 the ZuHändenDrucken property decides whether zuHänden is
                     ' printed.
-                    AdresseAnschriftAufbauen = evrovanProjektauftrag.AdresseAnschriftAufbauen(AdrGruppe, AdrNummer, Anrede, Name1, Name2, IIf(ZuHändenDrucken, Me.zuHänden, ""), Straße, PLZ, Ort, VertretenDurch, LandBezeichnung, Land, Name3)
+                    AdresseAnschriftAufbauen = Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.AdresseAnschriftAufbauen(AdrGruppe, AdrNummer, Anrede, Name1, Name2, IIf(ZuHändenDrucken, Me.zuHänden, ""), Straße, PLZ, Ort, VertretenDurch, LandBezeichnung, Land, Name3)
                 Else
                     ' Other prefixes read ZuHändenDrucken from the address row, not from the
                     ' property.
-                    AdresseAnschriftAufbauen = evrovanProjektauftrag.AdresseAnschriftAufbauen(AdrGruppe, AdrNummer, Anrede, Name1, Name2, IIf(objAdrRow("ZuHändenDrucken"), Me.zuHänden, ""), Straße, PLZ, Ort, VertretenDurch, LandBezeichnung, Land, "Name 3 aus Adresse übernehmen")
+                    AdresseAnschriftAufbauen = Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.AdresseAnschriftAufbauen(AdrGruppe, AdrNummer, Anrede, Name1, Name2, IIf(objAdrRow("ZuHändenDrucken"), Me.zuHänden, ""), Straße, PLZ, Ort, VertretenDurch, LandBezeichnung, Land, "Name 3 aus Adresse übernehmen")
                 End If
             Catch ex As Exception
                 ' Any exception from the Projektauftrag routine, including a missing row or
@@ -182,7 +182,7 @@ Partial Public MustInherit Class clsBaseProjektRegieDatenProvider
             ' quotes.
             AdrNummer = Nummer
             'Zusatzdaten aus Debitoren-Archiv-Web holen
-            Dim AdrDS As DataSet = OpenDataset(GetSqlConNeu, "SELECT * FROM Adressen WHERE Gruppe=" & Gruppe & " AND Nummer=" & Nummer)
+            Dim AdrDS As DataSet = SqlConnect.OpenDataset(GetSqlConNeu, "SELECT * FROM Adressen WHERE Gruppe=" & Gruppe & " AND Nummer=" & Nummer)
             If AdrDS.Tables(0).Rows.Count > 0 Then
                 Dim CurADR As DataRow = AdrDS.Tables(0).Rows(0)   'Adresstabelle
                 Bemerkung = CurADR.Item("Bemerkung").ToString
@@ -206,7 +206,7 @@ Partial Public MustInherit Class clsBaseProjektRegieDatenProvider
                 ' The dataset is cleared and then replaced by the AdressenUserDef query result.
                 AdrDS.Clear()
                 'USERDEF Daten holen
-                AdrDS = OpenDataset(GetSqlConNeu, "SELECT * FROM AdressenUserDef WHERE AdrGruppe=" & Gruppe & " AND AdrNummer=" & Nummer)
+                AdrDS = SqlConnect.OpenDataset(GetSqlConNeu, "SELECT * FROM AdressenUserDef WHERE AdrGruppe=" & Gruppe & " AND AdrNummer=" & Nummer)
                 ' Without an AdressenUserDef row the UserDef fields keep their previous values,
                 ' and the function still returns True.
                 If AdrDS.Tables(0).Rows.Count > 0 Then

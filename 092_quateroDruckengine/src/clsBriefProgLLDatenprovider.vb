@@ -82,11 +82,11 @@ Public Class clsBriefProgLLDatenprovider
         ' address, and the other object stays Nothing. Without a customer number both stay
         ' Nothing.
         If iAdrNr > 0 Then
-            If iAdrGr = EvrovanGruppen.Personal Then
+            If iAdrGr = AdrGruppe.Personal Then
                 objPersonal = New Adresse(iAdrNr, AdrGruppe.Personal)
                 objPersonal.Nachlesen()
             Else
-                objAdressat = New Adresse(iAdrNr, AdrGruppe.Adressen)
+                objAdressat = New Adresse(iAdrNr, AdrGruppe.Kunde)
                 objAdressat.Nachlesen()
             End If
         End If
@@ -101,7 +101,7 @@ Public Class clsBriefProgLLDatenprovider
             .ProjektNr = strProjektVorgang
             .VorgangsNr = strRegieVorgang
             .BestellNr = strBestellVorgang
-            .DokumentTyp = SchriftverkehrDokumentenTyp.Angebot
+            .DokumentTyp = SchriftverkehrDokumentenTyp.Brief
             .DokumentTypNummer = CStr(iBriefNummer)
         End With
 

@@ -115,7 +115,7 @@ Public Class clsCreateFormulartyp
 
     Public Sub CopyVorlage(ByVal Con As SqlClient.SqlConnection, ByVal FormNummer As Integer, ByVal QuellVorlageNr As Integer, ByVal ZielVorlageNr As Integer, Optional ByVal ZielFormatDatei As String = "", Optional ByVal ZielVorlageBez As String = "")
         Dim lCmd As New SqlCommand
-        Dim tblF As DataSet = evrovanProjektauftrag.OpenDataset(Con, "SELECT FormStatus FROM Auftrag_Formular_Neu WHERE FormNummer=" & ZielVorlageNr & " AND FormStatus=" & FormNummer)
+        Dim tblF As DataSet = Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.OpenDataset(Con, "SELECT FormStatus FROM Auftrag_Formular_Neu WHERE FormNummer=" & ZielVorlageNr & " AND FormStatus=" & FormNummer)
         If tblF.Tables(0).Rows.Count = 0 Then
             lCmd.Connection = Con
             lCmd.CommandType = CommandType.Text

@@ -68,7 +68,7 @@ Public Class clsDebiEinzugListeDatenProvider
         Dim LastschriftData As New DocboxDebitor
         ' The archive date is the day of archiving, not a date taken from the printed data.
         LastschriftData.Datum = Date.Today
-        LastschriftData.DokumentTyp = Docbox.Allgemein.StrukturBase.DebitorDokumentenTyp.Lastschrift
+        LastschriftData.DokumentTyp = Docbox.Allgemein.StrukturBase.DebitorDokumentenTyp.Bankeinzugsliste
 
         ' Example result: "5. <month name> - <Sequenz> - Konto <Kontoname>". The month name
         ' follows the current culture.

@@ -88,7 +88,7 @@ Public Class clsDebitorBetraegeDatenProvider
                 ' example 1 NettoBuchBetrag gets DebiBetragNetto. A new name needs a value at the
                 ' same position. Choose evaluates every argument on each pass, but loading happens
                 ' only once.
-                DatenEmpfänger.SetVariable(APrefix & tmpstrAusgabe, Choose(i, DebiBetragNetto, DebiBetragBrutto, DebiZahlbetragNetto, DebiZahlbetragBrutto, DebiSkontoBetragNetto, DebiSkontoBetragBrutto, DebiMinderungBetragNetto, DebiMinderungBetragBrutto), "", True, False)
+                DatenEmpfänger.SetVariable(APrefix & tmpstrAusgabe, CDbl(Choose(i, DebiBetragNetto, DebiBetragBrutto, DebiZahlbetragNetto, DebiZahlbetragBrutto, DebiSkontoBetragNetto, DebiSkontoBetragBrutto, DebiMinderungBetragNetto, DebiMinderungBetragBrutto)), "", True, False)
                 i += 1
             Next
 
@@ -110,7 +110,7 @@ Public Class clsDebitorBetraegeDatenProvider
             For Each tmpstrAusgabe As String In strAusgaben
                 ' Same position mapping between strAusgaben and the Choose arguments as in
                 ' DruckVariablenDefinieren.
-                DatenEmpfänger.SetField(APrefix & tmpstrAusgabe, Choose(i, DebiBetragNetto, DebiBetragBrutto, DebiZahlbetragNetto, DebiZahlbetragBrutto, DebiSkontoBetragNetto, DebiSkontoBetragBrutto, DebiMinderungBetragNetto, DebiMinderungBetragBrutto))
+                DatenEmpfänger.SetField(APrefix & tmpstrAusgabe, CDbl(Choose(i, DebiBetragNetto, DebiBetragBrutto, DebiZahlbetragNetto, DebiZahlbetragBrutto, DebiSkontoBetragNetto, DebiSkontoBetragBrutto, DebiMinderungBetragNetto, DebiMinderungBetragBrutto)))
                 i += 1
             Next
 
@@ -128,7 +128,7 @@ Public Class clsDebitorBetraegeDatenProvider
 
         If strRechnungNr <> "" Then
             ' The fields passed here are the ones the getters return.
-            DebiConnex.DebiVerw_GetDebitorWerteNeu(RechnungNr.ToString, ZahlDatum, RechnungsZahlBetragNetto, RechnungsZahlBetragBrutto, RechnungsRestBetragNetto, RechnungsRestBetragBrutto, RechnungsBetragSkontoNetto, RechnungsBetragSkontoBrutto, RechnungsMinderungNetto, RechnungsMinderungBrutto, Sicherheitseinbehalt, SicherheitsEinbehaltProzent, SkontoGebuchtNetto, SkontoGebuchtBrutto, SkontoSatzGebucht, RechnungsKundenNr, RechnungsKonto, RechnungsBetragNetto, RechnungsBetragBrutto)
+            DebiConnex.DebiVerw_GetDebitorWerteNeu(RechnungNr.ToString, ZahlDatum, RechnungsZahlBetragNetto, RechnungsZahlBetragBrutto, RechnungsRestBetragNetto, RechnungsRestBetragBrutto, RechnungsBetragSkontoNetto, RechnungsBetragSkontoBrutto, RechnungsMinderungNetto, RechnungsMinderungBrutto, Sicherheitseinbehalt, SicherheitsEinbehaltProzent, SkontoGebuchtNetto, SkontoGebuchtBrutto, SkontoSatzGebucht, RechnungsKundenNr, RechnungsKonto, RechnungsBetragNetto, RechnungsBetragBrutto, Date.MaxValue)
         End If
 
         blnDebiGeladen = True

@@ -44,6 +44,7 @@ Public Class clsExcelDruckDatenEmpfänger
     Private blnInit As Boolean
     Private intCurRow As Integer
 
+    Private objExcel As Quatero.Basis.ExcelCon
     Private objExcelApp As Microsoft.Office.Interop.Excel.Application
     Private objSheet As Microsoft.Office.Interop.Excel.Worksheet
     Private objVorlageSheet As Microsoft.Office.Interop.Excel.Worksheet

@@ -101,7 +101,7 @@ Public Class clsFormulartypDesignVarsFields
         Sub Add(ByVal Name As String, ByVal Wert As String, ByVal LLTyp As LlFieldType)
             Add(Name, Wert, Wert, LLTyp)
         End Sub
-        Sub Add(ByVal Name As String, ByVal DesignWert As String, ByVal DefaultWert As String, ByVal LLTyp As LlFieldType)
+        Sub Add(ByVal Name As String, Optional ByVal DesignWert As String = "", Optional ByVal DefaultWert As String = "", Optional ByVal LLTyp As LlFieldType = LlFieldType.Text)
             ' The default placeholder is "[Name]", and the entry is shown in the designer,
             ' selectable in text and used for file names.
             Add(Name, DesignWert, DefaultWert, LLTyp, "[" + Name + "]", True, True, True)

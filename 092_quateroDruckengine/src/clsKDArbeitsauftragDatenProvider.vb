@@ -62,7 +62,7 @@ Public Class clsKDArbeitsauftragDatenProvider
     Public Sub SetAusstattung(ByVal DrKopf As DataRow)
 
         Dim DBCe As SqlClient.SqlConnection = Quatero.Basis.Datenbank.SqlConnect.GetSqlCon
-        Dim PHE As Quatero.Basis.clsPlatzhalterErsetzen = New Quatero.Basis.clsPlatzhalterErsetzen
+        Dim PHE As clsPlatzhalterErsetzen = New clsPlatzhalterErsetzen
 
         Me.VorgangNr = UtilString.NZ(DrKopf.Item("KT_VorgangsNr"))
         Me.LeerzeilenZwischenPositionen = 0
@@ -70,7 +70,7 @@ Public Class clsKDArbeitsauftragDatenProvider
         Me.Skontoziel = 0
         Me.SkontoSatz = 0
         Me.Zahlungsziel = 0
-        Me.MWSTArt = Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypMWSTArt.MWSTArtVoll
+        Me.MWSTArt = Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypMWSTArt.RechnungMitMehrwertsteuer
         ' Paragraph13Rechnung is not set by this method, so its existing value decides between
         ' 0 and 19 percent.
         If Me.Paragraph13Rechnung Then

@@ -33,13 +33,13 @@ Public Class clsKÜDatenProvider
         End Get
         Set(ByVal value As ListLabel)
             If Not IsNothing(objLL) Then
-                RemoveHandler objLL.AutoDefineVariable, New AutoDefineElementHandler(AddressOf LLAutoDefineVariable)
+                RemoveHandler objLL.AutoDefineVariable, AddressOf LLAutoDefineVariable
             End If
 
             MyBase.LL = value
 
             If Not IsNothing(value) Then
-                AddHandler objLL.AutoDefineVariable, New AutoDefineElementHandler(AddressOf LLAutoDefineVariable)
+                AddHandler objLL.AutoDefineVariable, AddressOf LLAutoDefineVariable
             End If
         End Set
     End Property

@@ -62,7 +62,7 @@ Public Class clsKrediUeberwListeDatenProvider
 
         Dim ArchivDokument As New DocboxKreditor
         ArchivDokument.Datum = Today
-        ArchivDokument.DokumentTyp = StrukturBase.KreditorDokumentenTyp.Ueberweisungsliste
+        ArchivDokument.DokumentTyp = StrukturBase.KreditorDokumentenTyp.Sonstiges
         ' A document archived on 3 March gets "3. " plus the month name in the current
         ' culture. An account name appends " - Konto " and the name.
         ArchivDokument.FileNameSupplement = String.Format("{0}. {1}", ArchivDokument.Datum.Day, ArchivDokument.Datum.ToString("MMMM"))

@@ -198,7 +198,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
 
   Public Overridable Sub VorschauFensterClose(ByVal sender As System.Object, ByVal E As System.Windows.Forms.FormClosedEventArgs)
     Try
-      ProgVars.AddDebug(TypDebugMeldungsArt.StartEnd, TypeName(Me) & ".VorschauFensterClose")
+      ProgVars.AddDebug(TypDebugMeldungsArt.Info, TypeName(Me) & ".VorschauFensterClose")
     Catch ex As Exception
     End Try
     RaiseEvent VorschaufensterGeschlossen()
@@ -227,17 +227,17 @@ Partial Public Class clsLLDruckDatenEmpfänger
     If Me.InWPFAnwendungIntegrieren Then
       System.Windows.Forms.Integration.WindowsFormsHost.EnableWindowsFormsInterop()
     End If
-    ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf, "Preview WinForm erstellen")
+    ProgVars.AddDebug(TypDebugMeldungsArt.Info, "Preview WinForm erstellen")
 
     objPreview = New frmLLPreview
 
-    ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf, "Preview WinForm erstellt")
+    ProgVars.AddDebug(TypDebugMeldungsArt.Info, "Preview WinForm erstellt")
 
     objPreview.CallBackVorschauGeschlossen = CallBackVorschauGeschlossen
     AddHandler objPreview.FormClosed, AddressOf VorschauFensterClose
 
     objPreview.Show()
-    ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf, "Preview WinForm Show")
+    ProgVars.AddDebug(TypDebugMeldungsArt.Info, "Preview WinForm Show")
 
     ' Lets the window paint before the long rendering that follows.
     Application.DoEvents()
@@ -341,7 +341,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
       AddHandler .ZUGFeRD_Datei_Erstellt, AddressOf ZUGFeRD_Datei_Erstellt_Event
 
 
-      ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf, "intAusgabeModus=" & CStr(CInt(intAusgabeModus)))
+      ProgVars.AddDebug(TypDebugMeldungsArt.Info, "intAusgabeModus=" & CStr(CInt(intAusgabeModus)))
 
       If intAusgabeModus = evrovanDruckAusgabeModus.PDFExport OrElse intAusgabeModus = evrovanDruckAusgabeModus.PDFExportUndMail Then
 
@@ -411,9 +411,9 @@ Partial Public Class clsLLDruckDatenEmpfänger
         .VorschauParentTreeViewNode = ParentPreviewNode
 
         .UnterschriftForm = UnterschriftForm
-        ProgVars.AddDebug(TypDebugMeldungsArt.Zwischenschritt, "vor AddVorschauThread")
+        ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, "vor AddVorschauThread")
         objPreview.AddVorschauThread(X)
-        ProgVars.AddDebug(TypDebugMeldungsArt.Zwischenschritt, "nach AddVorschauThread")
+        ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, "nach AddVorschauThread")
 
       ElseIf intAusgabeModus = clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken Then
 
@@ -496,7 +496,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
 
     intAusgabeModus = AusgabeModus
 
-    SetAusgabeOptionen(FormularNummer, VorlageNr, "Druck_Formulartypen")
+    MyBase.SetAusgabeOptionen(FormularNummer, VorlageNr, "Druck_Formulartypen")
     ' The template settings are reloaded unless the current ones have a cover file equal to their
     ' format file. That equality only holds after AddDocument copied DeckblattDatei into
     ' FormatDatei, so the cover swap survives this call.
@@ -611,7 +611,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
 
       objLL.Core.LlPrintWithBoxStart(CType(VorlageSchachtInfo.BerichtArt, ListLabel25.LlProject), ProgVars.GetDateinameAllgemein(VorlageSchachtInfo.FormatDatei), LlPrintMode.Preview, CType(6, LlBoxType), CType(0, IntPtr), "test")
     Else
-      EvrovanMsgBox.Show("Vorlage '" & ProgVars.GetDateinameAllgemein(VorlageSchachtInfo.FormatDatei) & "' nicht gefunden!", EvrovanMsgBoxStyle.OkOnly)
+      EvrovanMsgBox.Show("Vorlage '" & ProgVars.GetDateinameAllgemein(VorlageSchachtInfo.FormatDatei) & "' nicht gefunden!", EvrovanMsgBoxStyle.ButtonOKOnly)
     End If
 
     Me.DatenProvider.LL = Nothing
@@ -668,7 +668,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
         objLL.Core.LlDefineLayout(ParentWindowHandle, "quatero", CType(VorlageSchachtInfo.BerichtArt, ListLabel25.LlProject), ProgVars.GetDateinameAllgemein(objLL.AutoProjectFile))
         blnDesign = False
       Else
-        EvrovanMsgBox.Show("Vorlage '" & objLL.AutoProjectFile & "' nicht gefunden!", EvrovanMsgBoxStyle.OkOnly)
+        EvrovanMsgBox.Show("Vorlage '" & objLL.AutoProjectFile & "' nicht gefunden!", EvrovanMsgBoxStyle.ButtonOKOnly)
       End If
 
     Catch ex As Exception
@@ -1120,7 +1120,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
   ''' </summary>
   Private Sub LLXMLDateiAlsVariablenAnDatenprovider(DatenPro As clsBaseLLDatenProvider)
 
-    ProgVars.AddDebug(TypDebugMeldungsArt.Zwischenschritt, ">>LLXMLDateiAlsVariablenAnDatenprovider")
+    ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, ">>LLXMLDateiAlsVariablenAnDatenprovider")
 
     Dim strDateiname As String
     Dim readIsItemElement As Boolean
@@ -1132,7 +1132,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
         ' No external resources are resolved while reading.
         xmlr.XmlResolver = Nothing
         Dim strItemName As String = ""
-        ProgVars.AddDebug(TypDebugMeldungsArt.Zwischenschritt, "Datei existiert")
+        ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, "Datei existiert")
         Try
           'When the Read method is called, the parser reads the next node
           While (xmlr.Read())
@@ -1162,15 +1162,15 @@ Partial Public Class clsLLDruckDatenEmpfänger
 
         Catch ex As Exception
           ' A parse error stops reading; values already handed to the provider stay set.
-          ProgVars.AddDebug(TypDebugMeldungsArt.EventFehler, "Fehler bei Parameterlesen aus XML Datei " & ex.Message)
+          ProgVars.AddDebug(TypDebugMeldungsArt.ErrorMsg, "Fehler bei Parameterlesen aus XML Datei " & ex.Message)
         End Try
 
-        ProgVars.AddDebug(TypDebugMeldungsArt.Zwischenschritt, "LLXMLDateiAlsVariablenAnDatenprovider>>")
+        ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, "LLXMLDateiAlsVariablenAnDatenprovider>>")
 
       End Using
     Else
       If DatenPro.LLFormularElementeWertedatei <> "" Then
-        ProgVars.AddDebug(TypDebugMeldungsArt.Zwischenschritt, "Datei existiert nicht")
+        ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, "Datei existiert nicht")
       End If
 
     End If
@@ -1183,13 +1183,13 @@ Partial Public Class clsLLDruckDatenEmpfänger
 
     Try
       If objLL.ExportOptions.Contains(Art) Then
-        objLL.ExportOptions(Art) = Wert
+        objLL.ExportOptions.Add(Art, Wert)
       Else
         objLL.ExportOptions.Add(Art, Wert)
       End If
 
     Catch
-      objLL.ExportOptions(Art) = Wert
+      objLL.ExportOptions.Add(Art, Wert)
     End Try
   End Sub
 
@@ -1207,8 +1207,8 @@ Partial Public Class clsLLDruckDatenEmpfänger
     Dim objTempFile As clsTempFile
     Dim blnInfoFormSichtbar As Boolean = False
 
-    ProgVars.AddDebug(TypDebugMeldungsArt.Zwischenschritt, ">>ErstelleVorschaudatei ")
-    ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf, String.Format("AktExemplar={0}, Dateiname={1}, FürVorschau={2},FürPDF={3},FürTatsächlichenAusdruck={4},CombitAusgabeDialogAnzeigen={5}", AktExemplar, Dateiname, FürVorschau, FürPDF, FürTatsächlichenAusdruck, CombitAusgabeDialogAnzeigen))
+    ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, ">>ErstelleVorschaudatei ")
+    ProgVars.AddDebug(TypDebugMeldungsArt.Info, String.Format("AktExemplar={0}, Dateiname={1}, FürVorschau={2},FürPDF={3},FürTatsächlichenAusdruck={4},CombitAusgabeDialogAnzeigen={5}", AktExemplar, Dateiname, FürVorschau, FürPDF, FürTatsächlichenAusdruck, CombitAusgabeDialogAnzeigen))
 
     If Not IsNothing(DatenProvider) Then
       intAktExemplar = AktExemplar
@@ -1269,7 +1269,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
             ' is written completely before it is shown.
             If objPreview.LLView.FileName = "" Then
               Try
-                ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf, "Vor setzen der Previewdatei '" & DateinamePreviewDatei & "'")
+                ProgVars.AddDebug(TypDebugMeldungsArt.Info, "Vor setzen der Previewdatei '" & DateinamePreviewDatei & "'")
                 objLL.PreviewControl = objPreview.LLView
                 objLL.IncrementalPreview = True
                 objPreview.LLView.FileName = DateinamePreviewDatei
@@ -1336,7 +1336,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
         ' already added.
         If Not IsNothing(delAufrufVorAusgabe) Then delAufrufVorAusgabe.Invoke(objVorschauDateien)
 
-        objLL.ExportOptions(CType(1, ListLabel25.LlExportOption)) = Quatero.Basis.IxmeTo.UtilDienst.GetFileName(Dateiname)
+        objLL.ExportOptions.Add(CType(1, ListLabel25.LlExportOption), Quatero.Basis.IxmeTo.UtilDienst.GetFileName(Dateiname))
 
         ' The user picks the output target in this dialog, which is opened over objPreview, so the
         ' preview form must exist.
@@ -1350,7 +1350,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
               If DatenProvider.ZUGFeRD_XML_MitPDF_Erstellen OrElse (DatenProvider.ZUGFeRDErzwingen OrElse VorlageSchachtInfo.ZUGFeRDEnabled) Then
                 strZUGFeRDDatei = DatenProvider.GetZUGFeRDXMLDatei(ProgVars, "")
                 If strZUGFeRDDatei <> "" Then
-                  ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf, "ZUGFeRD Datei erstellt: " & strZUGFeRDDatei)
+                  ProgVars.AddDebug(TypDebugMeldungsArt.Info, "ZUGFeRD Datei erstellt: " & strZUGFeRDDatei)
                   ' The XRechnung variant forces its own conformance level and version 2.1. Every
                   ' other variant uses the provider's level with version 0.
                   If DatenProvider.ZUGFeRD_Variante = clsZUGFeRD_Varianten.Variante.PDFMitXRechnung Then
@@ -1367,10 +1367,10 @@ Partial Public Class clsLLDruckDatenEmpfänger
                   objTempFile = New clsTempFile(strZUGFeRDDatei)
                   objTempFile.AutoDelete = True
                 Else
-                  ProgVars.AddDebug(TypDebugMeldungsArt.EventFehler, "Keine ZUGFeRD Datei erstellt")
+                  ProgVars.AddDebug(TypDebugMeldungsArt.ErrorMsg, "Keine ZUGFeRD Datei erstellt")
                 End If
               Else
-                ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf, "ZUGFeRD in Schachteinstellungen deaktiviert")
+                ProgVars.AddDebug(TypDebugMeldungsArt.Info, "ZUGFeRD in Schachteinstellungen deaktiviert")
               End If
             End If
           Catch ex As Exception
@@ -1397,10 +1397,10 @@ Partial Public Class clsLLDruckDatenEmpfänger
           ' The XML is produced when the provider asks for it, when it is forced, or when the
           ' template enables it. An empty name from GetZUGFeRDXMLDatei gives a plain PDF.
           If (DatenProvider.ZUGFeRD_XML_MitPDF_Erstellen OrElse DatenProvider.ZUGFeRDErzwingen) OrElse VorlageSchachtInfo.ZUGFeRDEnabled Then
-            ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf, "Aufruf ZUGFeRD Datei erstellen")
+            ProgVars.AddDebug(TypDebugMeldungsArt.Info, "Aufruf ZUGFeRD Datei erstellen")
             strZUGFeRDDatei = DatenProvider.GetZUGFeRDXMLDatei(ProgVars, "")
             If strZUGFeRDDatei <> "" Then
-              ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf, "ZUGFeRD Datei erstellt: " & strZUGFeRDDatei)
+              ProgVars.AddDebug(TypDebugMeldungsArt.Info, "ZUGFeRD Datei erstellt: " & strZUGFeRDDatei)
               objLL.Core.LlXSetParameter(LlExtensionType.Export, "PDF", "PDF.PDFAMode", "1")
               objLL.Core.LlXSetParameter(LlExtensionType.Export, "PDF", "PDF.ZUGFeRDXmlPath", strZUGFeRDDatei)
               If DatenProvider.ZUGFeRD_Variante = clsZUGFeRD_Varianten.Variante.PDFMitXRechnung Then
@@ -1413,10 +1413,10 @@ Partial Public Class clsLLDruckDatenEmpfänger
               objTempFile = New clsTempFile(strZUGFeRDDatei)
               objTempFile.AutoDelete = True
             Else
-              ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf, "Keine ZUGFeRD Datei erstellt")
+              ProgVars.AddDebug(TypDebugMeldungsArt.Info, "Keine ZUGFeRD Datei erstellt")
             End If
           Else
-            ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf, "ZUGFeRD in Schachteinstellungen deaktiviert")
+            ProgVars.AddDebug(TypDebugMeldungsArt.Info, "ZUGFeRD in Schachteinstellungen deaktiviert")
           End If
 
           objLL.Core.LlPrintStart(CType(VorlageSchachtInfo.BerichtArt, ListLabel25.LlProject), ProgVars.GetDateinameAllgemein(VorlageSchachtInfo.FormatDatei), LlPrintMode.Export)
@@ -1472,7 +1472,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
           DatenProvider.intCurLineDetails = -1
           Do While Not blnKeineDetails AndAlso Not DatenProvider.DetailEOF
             DatenProvider.NextDetailsatz()
-            ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf, "verarbeite Datensatznr.: " & CStr(DatenProvider.intCurLineDetails))
+            ProgVars.AddDebug(TypDebugMeldungsArt.Info, "verarbeite Datensatznr.: " & CStr(DatenProvider.intCurLineDetails))
 
             ' intEtikettNr is never reset on this instance, so label numbers continue across
             ' headers and across later runs.
@@ -1593,7 +1593,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
       End If
     End If
 
-    ProgVars.AddDebug(TypDebugMeldungsArt.Zwischenschritt, "ErstelleVorschaudatei>>")
+    ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, "ErstelleVorschaudatei>>")
 
     Return objVorschauDateien
   End Function
@@ -1890,7 +1890,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
 
         ' The XML is created after the PDF and its name is stored for the mail attachment.
         If DatenProvider.ZUGFeRD_XML_MitPDF_Erstellen Then
-          ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf, "Aufruf ZUGFeRD Datei erstellen")
+          ProgVars.AddDebug(TypDebugMeldungsArt.Info, "Aufruf ZUGFeRD Datei erstellen")
 
           DatenProvider.ZUGFeRD_XML_MitPDF_Dateiname = DatenProvider.GetZUGFeRDXMLDatei(ProgVars, Dateiname)
 
@@ -1903,6 +1903,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
 
     Catch ex As Exception
       ' Any exception makes the result False; earlier steps are not undone.
+      ProgVars.AddDebug(TypDebugMeldungsArt.ErrorMsg, ex.ToString) 'DEBUGTMP
       Return False
     End Try
     Return True
@@ -1934,15 +1935,15 @@ Partial Public Class clsLLDruckDatenEmpfänger
       If objELOVorgaben.ArchivOption = 0 Then
         ' Frage, so oder so
         If Not DatenProvider.EloFrageBereitsgestellt Then
-          DatenProvider.EloFrageAntwort = EvrovanMsgBox.Show("Möchten Sie das Dokument '" & DatenProvider.Ausgabebezeichnung & "' archivieren?", EvrovanMsgBoxStyle.YesNoCancel Or EvrovanMsgBoxStyle.Question, "Archivieren", "Nicht archivieren", "ELO Bestätigung")
+          DatenProvider.EloFrageAntwort = EvrovanMsgBox.Show("Möchten Sie das Dokument '" & DatenProvider.Ausgabebezeichnung & "' archivieren?", EvrovanMsgBoxStyle.ButtonYesNoCustum Or EvrovanMsgBoxStyle.PictureExclamation, "Archivieren", "Nicht archivieren", "ELO Bestätigung")
           DatenProvider.EloFrageBereitsgestellt = True
         End If
-        If DatenProvider.EloFrageAntwort <> EvrovanMsgBoxResult.Yes Then Exit Sub
+        If DatenProvider.EloFrageAntwort <> EvrovanMsgBoxResult.EvrovanYes Then Exit Sub
       End If
 
       Dim objELO As Elo.ELO
       objELO = New Elo.ELO
-      objELO.Starten(Elo.ELO.WindowState.Minimiert)
+      objELO.Starten(Elo.ELO.WindowState.MINIMIZE)
 
 
       If VorlageSchachtInfo.ArchivierungÜberPDFExport Then
@@ -1971,13 +1972,13 @@ Partial Public Class clsLLDruckDatenEmpfänger
       ' answer.
       If DocboxArchivierung() Then
         If VorlageSchachtInfo.ArchivierungÜberPDFExport Then
-          If DocboxConfig.ArchivierungFrage = DocboxConfig.ArchivierungFrageOption.MitNachfrage Then
+          If DocboxConfig.ArchivierungFrage = DocboxConfig.ArchivierungFrageOption.VorArchivierungFragen Then
 
             If Not DatenProvider.EloFrageBereitsgestellt Then
-              DatenProvider.EloFrageAntwort = EvrovanMsgBox.Show("Möchten Sie das Dokument '" & DatenProvider.Ausgabebezeichnung & "' archivieren?", EvrovanMsgBoxStyle.YesNoCancel Or EvrovanMsgBoxStyle.Question, "Archivieren", "Nicht archivieren", "Docbox Bestätigung")
+              DatenProvider.EloFrageAntwort = EvrovanMsgBox.Show("Möchten Sie das Dokument '" & DatenProvider.Ausgabebezeichnung & "' archivieren?", EvrovanMsgBoxStyle.ButtonYesNoCustum Or EvrovanMsgBoxStyle.PictureExclamation, "Archivieren", "Nicht archivieren", "Docbox Bestätigung")
               DatenProvider.EloFrageBereitsgestellt = True
             End If
-            If DatenProvider.EloFrageAntwort <> EvrovanMsgBoxResult.Yes Then Exit Sub
+            If DatenProvider.EloFrageAntwort <> EvrovanMsgBoxResult.EvrovanYes Then Exit Sub
           End If
 
           If Not DatenProvider.ELOArchiviert Then
@@ -2002,7 +2003,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
           End If
         Else
           If DatenProvider.UnterstuetztArchivierung Then
-            EvrovanMsgBox.Show("Die Docbox Archivierung ist für die gewählte Vorlage nicht aktiviert!" & vbNewLine & "Docbox Archivierung wurde abgebrochen.", EvrovanMsgBoxStyle.Critical, "", "", "Drucken", "Docbox Archivierung", "Docbox Archivierung Hinweis")
+            EvrovanMsgBox.Show("Die Docbox Archivierung ist für die gewählte Vorlage nicht aktiviert!" & vbNewLine & "Docbox Archivierung wurde abgebrochen.", EvrovanMsgBoxStyle.PictureCritical, "", "", "Drucken", "Docbox Archivierung", "Docbox Archivierung Hinweis")
           End If
         End If
 
@@ -2485,7 +2486,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
   Public Sub EingabeParameterSpeichern(objN As clsVorschauTreeViewNode)
 
 
-    ProgVars.AddDebug(TypDebugMeldungsArt.StartEnd, ">>EingabeParameterSpeichern")
+    ProgVars.AddDebug(TypDebugMeldungsArt.Info, ">>EingabeParameterSpeichern")
 
     StartLL()
     objLL.PreviewControl = Me.PreviewForm.LLView
@@ -2508,7 +2509,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
 
     objN.DruckDatenEmpfänger.LLXMLDateiAlsVariablenAnDatenprovider(objN.DruckDatenEmpfänger.DatenProvider)
 
-    ProgVars.AddDebug(TypDebugMeldungsArt.StartEnd, "EingabeParameterSpeichern>>")
+    ProgVars.AddDebug(TypDebugMeldungsArt.Info, "EingabeParameterSpeichern>>")
 
   End Sub
 
@@ -2556,7 +2557,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
 
   Public Sub StartLL2(ShowCombitPrinterOptions As Boolean)
 
-    ProgVars.AddDebug(TypDebugMeldungsArt.Zwischenschritt, ">>StartLL")
+    ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, ">>StartLL")
 
     ' StartLL and EndLL are reference-counted. Only the first open builds the ListLabel object and
     ' reads the used identifiers; nested opens reuse it.
@@ -2630,7 +2631,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
     ' Each StartLL must be matched by exactly one EndLL. Otherwise the object is never disposed,
     ' or it is disposed while still in use.
     intOpenCount += 1
-    ProgVars.AddDebug(TypDebugMeldungsArt.Zwischenschritt, "StartLL>> OpenCount=" & CStr(intOpenCount))
+    ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, "StartLL>> OpenCount=" & CStr(intOpenCount))
 
   End Sub
 
@@ -2649,7 +2650,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
   ''' throws, the count is forced to 1 so that Finally leaves it at 0.
   ''' </summary>
   Public Sub EndLL()
-    ProgVars.AddDebug(TypDebugMeldungsArt.Zwischenschritt, ">>EndLL")
+    ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, ">>EndLL")
     Try
       If intOpenCount = 1 Then
         objLL.Dispose()
@@ -2663,7 +2664,7 @@ Partial Public Class clsLLDruckDatenEmpfänger
       intOpenCount -= 1
     End Try
 
-    ProgVars.AddDebug(TypDebugMeldungsArt.Zwischenschritt, "Open Count=" & CStr(Me.intOpenCount) & "  EndLL>>")
+    ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, "Open Count=" & CStr(Me.intOpenCount) & "  EndLL>>")
 
   End Sub
 

@@ -1511,7 +1511,7 @@ L0:
     End Sub
 
     Public Sub SetAusgabeOptionen(ByVal FormStatus As Integer, ByVal VorlageNr As Integer)
-        SetAusgabeOptionen(FormStatus, VorlageNr, "Druck_Formulartypen")
+        MyBase.SetAusgabeOptionen(FormStatus, VorlageNr, "Druck_Formulartypen")
         If (FormStatus >= 10) And (FormStatus <= 150) Then
             ' FormStatus in steps of 10 picks the name: 10 Blankett, 20 Angebot, up to 150
             ' Wartungsauftrag. Status 130 gets a [Status] but no [VerzeichnisStatus] here, so any

@@ -104,7 +104,7 @@ Public Class clsPrinterCollection
             If UtilSystem.FileExist(LineInput) Then
                 dat = FileDateTime(LineInput)
                 ' Both branches set the flag, so an existing file is read whatever its date.
-                If DateSerial(Year(dat), Month(dat), Day(dat)) = Date.Today Then
+                If DateSerial(Year(dat), Month(dat), Microsoft.VisualBasic.Day(dat)) = Date.Today Then
                     PrinterIniExist = True
                 Else
                     PrinterIniExist = True
@@ -160,7 +160,7 @@ Public Class clsPrinterCollection
     End Sub
 
     Public Sub PrinterIniNeuAufbauen(strIniFile As String, strIgnorePrintersDefault As String)
-        Dim objfrmInfo As Quatero.Basis.Forms.frmInfoFenster
+        Dim objfrmInfo As frmInfoFenster
         Dim FileNumber As Integer
         Dim strIgnorePrinters As String
         Dim shtLoopCount As Short
@@ -171,7 +171,7 @@ Public Class clsPrinterCollection
         On Error GoTo 0
 
         strIgnorePrinters = ""
-        objfrmInfo = New Quatero.Basis.Forms.frmInfoFenster
+        objfrmInfo = New frmInfoFenster
         objfrmInfo.Visible = True
         objfrmInfo.SetInfoText("installierte Drucker werden ermittelt")
         objfrmInfo.cmdCancel.Visible = False
@@ -194,10 +194,10 @@ Public Class clsPrinterCollection
                 ' A name is skipped only when it is followed by CR LF in the ignore text, so each
                 ' ignored name must end its own line. Case is ignored.
                 If InStr(strIgnorePrintersDefault & ";" & strIgnorePrinters, strDefaultPrinter & vbCrLf, CompareMethod.Text) = 0 Then
-                    ProgVars.AddDebug(TypDebugMeldungsArt.Debug, "->LoadPrinterOptions " & strDefaultPrinter)
+                    ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, "->LoadPrinterOptions " & strDefaultPrinter)
                     objfrmInfo.strInfo.Text = "Druckerdaten ermitteln " & vbCrLf & "lese Drucker " & strDefaultPrinter
                     LoadPrinterOptions(strDefaultPrinter, objPrinterInfo)
-                    ProgVars.AddDebug(TypDebugMeldungsArt.Debug, "LoadPrinterOptions " & strDefaultPrinter & "->")
+                    ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, "LoadPrinterOptions " & strDefaultPrinter & "->")
                     If Not IsNothing(objPrinterInfo) Then
                         ' Drucker in Collection einfügen
                         m_objPrinterList.Add(objPrinterInfo)

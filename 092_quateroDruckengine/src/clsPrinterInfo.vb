@@ -188,7 +188,7 @@ Ende:
         Exit Function
 
 Errorhandler:
-        ProgVars.AddDebug(TypDebugMeldungsArt.Warning, Err.Description)
+        ProgVars.AddDebug(TypDebugMeldungsArt.ErrorMsg, Err.Description)
         PaperSourceNr = 0
         Resume Ende
     End Function
@@ -198,7 +198,7 @@ Errorhandler:
             Return m_objPaperSource.PaperSource(lngPaperSource)
         Catch ex As Exception
             PaperSourceName = ""
-            ProgVars.AddDebug(TypDebugMeldungsArt.Warning, ex.Message)
+            ProgVars.AddDebug(TypDebugMeldungsArt.ErrorMsg, ex.Message)
             Exit Function
         End Try
     End Function
@@ -221,7 +221,7 @@ Errorhandler:
             Number = m_objPaperSource.Item(m_intPaperSource).SchachtNummer
             FirstPaperSource = True
         Catch ex As Exception
-            ProgVars.AddDebug(TypDebugMeldungsArt.Warning, "clsPrinterInfo.FirstPaperSource: " & ex.Message)
+            ProgVars.AddDebug(TypDebugMeldungsArt.ErrorMsg, "clsPrinterInfo.FirstPaperSource: " & ex.Message)
             FirstPaperSource = False
         End Try
     End Function

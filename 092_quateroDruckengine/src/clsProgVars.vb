@@ -165,8 +165,8 @@ Public Class clsProgVars
         Dim strNode = m_strFormatDENode_ProjektRegie
         ' String.Replace is ordinal and case-sensitive here, unlike the VB Replace used elsewhere.
         ' With the default format "[Art] [AuftragNr] - [StatusText]" and order 1234 the result is
-        ' "R 1234 - " plus the status text. It becomes "P ..." when Herkunft is lbAuszahlung.
-        strNode = strNode.Replace("[Art]", IIf(P.Herkunft = EvrovanDokumentenDaten.lbAuszahlung, "P", "R"))
+        ' "R 1234 - " plus the status text. It becomes "P ..." when Herkunft is 1 (a project order).
+        strNode = strNode.Replace("[Art]", IIf(P.Herkunft = 1, "P", "R"))
         strNode = strNode.Replace("[AuftragNr]", P.AuftragNr)
         strNode = strNode.Replace("[StatusText]", EvrovanProjektauftrag.AB_GetStringFromStatus(P.AuftragStatus))
         Return strNode
@@ -550,7 +550,7 @@ Public Class clsProgVars
 
     Public Sub PrintDebug(strInfo As String, ex As Exception)
         ' ex must not be Nothing. Its message and stack trace are appended on separate lines.
-        AddDebug(TypDebugMeldungsArt.Fehler, "FEHLER:" & strInfo & vbCrLf & ex.Message & vbCrLf & "Stacktrace: " & ex.StackTrace)
+        AddDebug(TypDebugMeldungsArt.ErrorMsg, "FEHLER:" & strInfo & vbCrLf & ex.Message & vbCrLf & "Stacktrace: " & ex.StackTrace)
     End Sub
 
     '--- Fügt einen Text einer Textdatei hinzu
@@ -569,7 +569,7 @@ Public Class clsProgVars
 
         End Try
         Try
-            If m_intAusgabeLevel > 0 OrElse Level = TypDebugMeldungsArt.Fehler Then
+            If m_intAusgabeLevel > 0 OrElse Level = TypDebugMeldungsArt.ErrorMsg Then
                 If Not m_blnKeinSchreibrecht Then
                     If m_strFileName <> "" Then
                         If Level <= m_intAusgabeLevel Then

@@ -62,7 +62,7 @@ Public Class clsProjektauftragDatenProvider
     End Sub
     Public Overrides ReadOnly Property Herkunft As Integer
         Get
-            Return ProjektaufrufAus.Projektauftrag
+            Return 1 ' a project order: Herkunft 1, as the posting after printing reads it
         End Get
     End Property
 
@@ -102,10 +102,10 @@ Public Class clsProjektauftragDatenProvider
                                                  E.SonstKey, Today,
                                                  E.VonLfdNummer,
                                                  E.BisLfdNummer, "", "",
-                                                 E.MengeAus = clsBuchungEingrenzung.TypMengenHerkunft.NurAusLieferscheinen,
+                                                 E.MengeAus = Quatero.Basis.evrovanProjektauftrag.TypMengenHerkunft.MengeAusLieferschein,
                                                  E.AuchOhneAufmaßblatt,
                                                  E.VonAufmaßblatt, E.BisAufmaßblatt,
-                                                 E.MengeAus = clsBuchungEingrenzung.TypMengenHerkunft.NurAufAufmaßblatt, E.VonLieferschein, E.BisLieferschein,
+                                                 E.MengeAus = Quatero.Basis.evrovanProjektauftrag.TypMengenHerkunft.MengeAusAufmaß, E.VonLieferschein, E.BisLieferschein,
                                                  clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.MinAusgabeModus,
                                                  Me.VorlageNr, False)
 
@@ -146,11 +146,11 @@ Public Class clsProjektauftragDatenProvider
         Dim objPlatzHalterErsetzen As New clsPlatzhalterErsetzen
         Dim strSonstKeySQL As String = Replace(SonstKey, "'", "''")
 
-        ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf, ">>SetProjektAuftrag")
+        ProgVars.AddDebug(TypDebugMeldungsArt.Info, ">>SetProjektAuftrag")
 
         Me.Ausgabebezeichnung = "Projektauftrag " & ProjektNr
         Me.VorgangNr = ProjektNr.Replace("'", "''")
-        If AuftragStatus = TypAuftragStatus.Schlussrechnung AndAlso SonstKey = "" Then
+        If AuftragStatus = TypAuftragStatus.StatusSchlußRechnung AndAlso SonstKey = "" Then
             strSonstKey = "KEINE"
         Else
             strSonstKey = SonstKey
@@ -158,28 +158,28 @@ Public Class clsProjektauftragDatenProvider
 
         Me.VorgangStatus = AuftragStatus
 
-        ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf1, ">>SetProjektAuftrag 1")
+        ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, ">>SetProjektAuftrag 1")
 
         objSQLConnection.Open()
 
-        ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf1, ">>SetProjektAuftrag 2")
+        ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, ">>SetProjektAuftrag 2")
 
         Me.objDruckFormate = New clsDruckFormate
-        ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf1, ">>SetProjektAuftrag 3")
+        ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, ">>SetProjektAuftrag 3")
 
         objDruckFormate.SetAuftragNr(objSQLConnection, ProjektNr)
 
-        ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf1, ">>SetProjektAuftrag 4")
-        If (Me.MehrereAngeboteMöglich AndAlso AuftragStatus = TypAuftragStatus.Angebot) OrElse
-                AuftragStatus = TypAuftragStatus.Abrechnung OrElse
-                AuftragStatus = TypAuftragStatus.Abschlagsrechnung OrElse
-                AuftragStatus = TypAuftragStatus.Abschlagsrechnung_buchen Then
+        ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, ">>SetProjektAuftrag 4")
+        If (Me.MehrereAngeboteMöglich AndAlso AuftragStatus = TypAuftragStatus.StatusAngebot) OrElse
+                AuftragStatus = TypAuftragStatus.Abrechnungsangebot OrElse
+                AuftragStatus = TypAuftragStatus.StatusAbschlagRechnung OrElse
+                AuftragStatus = TypAuftragStatus.StatusAbschlagRechnung Then
             objdsTemp = SqlConnect.OpenDataset(objSQLConnection, "SELECT Druckdatum FROM Auftrag_Druckdatum WHERE AuftragNr='" & VorgangNr & "' AND Status=" & AuftragStatus & " AND Nummer='" & strSonstKeySQL & "' AND MengeAus=" & MengeAus)
         Else
             objdsTemp = SqlConnect.OpenDataset(objSQLConnection, "SELECT Druckdatum FROM Auftrag_Druckdatum WHERE AuftragNr='" & VorgangNr & "' AND Status=" & AuftragStatus & " AND MengeAus=" & MengeAus)
         End If
 
-        ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf1, ">>SetProjektAuftrag 5")
+        ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, ">>SetProjektAuftrag 5")
 
         If objdsTemp.Tables(0).Rows.Count > 0 Then
             Me.DruckDatum = objdsTemp.Tables(0).Rows(0).Item("Druckdatum")
@@ -188,22 +188,22 @@ Public Class clsProjektauftragDatenProvider
         objdsTemp = Nothing
 
         intABLfdNr = 0
-        ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf1, ">>SetProjektAuftrag 6")
+        ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, ">>SetProjektAuftrag 6")
 
-        If AuftragStatus = TypAuftragStatus.Abschlagsrechnung Then
+        If AuftragStatus = TypAuftragStatus.StatusAbschlagRechnung Then
             objdsTemp = SqlConnect.OpenDataset(objSQLConnection, "SELECT LfdNr FROM Auftrag_Rechnungen WHERE Rechnung_AuftragNr='" & Me.VorgangNr & "' AND RechnungNr='" & strSonstKeySQL & "'")
             If objdsTemp.Tables(0).Rows.Count > 0 Then
                 intABLfdNr = objdsTemp.Tables(0).Rows(0).Item("LfdNr")
             End If
         End If
 
-        ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf1, ">>SetProjektAuftrag.Adr1")
+        ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, ">>SetProjektAuftrag.Adr1")
 
         CType(objAdr1, clsProjektauftragAdresse1LLProvider).SetAuftragNr(ProjektNr, AuftragStatus, SonstKey)
         CType(objAdr2, clsProjektauftragAdresse2LLProvider).SetAuftragNr(ProjektNr, AuftragStatus, SonstKey)
         CType(objAdr3, clsProjektauftragAdresse3LLProvider).SetAuftragNr(ProjektNr, AuftragStatus, SonstKey)
         CType(objAdr4, clsProjektauftragAdresse4LLProvider).SetAuftragNr(ProjektNr, AuftragStatus, SonstKey)
-        ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf1, "SetProjektAuftrag.Adr4>>")
+        ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, "SetProjektAuftrag.Adr4>>")
 
         Me.eMailEmpfänger = {Me.objAdr1.eMail}
 
@@ -214,7 +214,7 @@ Public Class clsProjektauftragDatenProvider
         If DetailDaten.Tables(0).Rows.Count = 0 Then
             Do
                 blnWarteMeldung = False
-                ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf, "Warte auf Druckdaten für " & ProjektNr)
+                ProgVars.AddDebug(TypDebugMeldungsArt.Info, "Warte auf Druckdaten für " & ProjektNr)
                 While DetailDaten.Tables(0).Rows.Count = 0 And Not blnWarteMeldung
                     DetailDaten = Nothing
                     DetailDaten = SqlConnect.OpenDataset(objSQLConnection, "SELECT * FROM tmpDrucktabelle WHERE LfdNr<0 AND ProgID='" & ProgVars.ProgID & "' AND PrintID='" & VorgangNr & "' ORDER BY LfdNr")
@@ -235,10 +235,10 @@ Public Class clsProjektauftragDatenProvider
                     DetailDaten = Nothing
                     DetailDaten = SqlConnect.OpenDataset(objSQLConnection, "SELECT * FROM tmpDrucktabelle WHERE ControlString='EndOfPrint' AND ProgID='" &
                                                          ProgVars.ProgID & "' AND PrintID='" & VorgangNr & "' ORDER BY LfdNr")
-                    ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf1, "Warte auf Druckdaten..." & objSQLConnection.ConnectionString)
+                    ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, "Warte auf Druckdaten..." & objSQLConnection.ConnectionString)
                 End While
             Loop Until DetailDaten.Tables(0).Rows.Count > 0
-            ProgVars.AddDebug(TypDebugMeldungsArt.Ablauf, "Druckdaten für " & ProjektNr & " vorhanden")
+            ProgVars.AddDebug(TypDebugMeldungsArt.Info, "Druckdaten für " & ProjektNr & " vorhanden")
         End If
 
         ' Teiltotal- und Gesamtsumme
@@ -251,7 +251,7 @@ Public Class clsProjektauftragDatenProvider
         Else
             DetailDaten = SqlConnect.OpenDataset(objSQLConnection, "SELECT * FROM tmpDrucktabelle WHERE PrintID='" & Me.VorgangNr & "' AND ProgID='" & ProgVars.ProgID & "' ORDER BY LfdNr")
         End If
-        If AuftragStatus = TypAuftragStatus.Angebot OrElse
+        If AuftragStatus = TypAuftragStatus.StatusAngebot OrElse
             AuftragStatus = TypAuftragStatus.Angebotsabsage Then
             KopfDaten = SqlConnect.OpenDataset("SELECT AngebotNr FROM Auftrag_Angebote WHERE AuftragNr='" & Me.VorgangNr & "' AND NACHTRKZ='" & Replace(Me.strSonstKey, "'", "''") & "'")
             If KopfDaten.Tables(0).Rows.Count > 0 Then
@@ -262,9 +262,9 @@ Public Class clsProjektauftragDatenProvider
         With KopfDaten.Tables(0).Rows(0)
             SetBankverbindung(NZ(.Item("IDBankverbindung"), 0))
             Select Case AuftragStatus
-                Case TypAuftragStatus.Auftragsbestätigung, TypAuftragStatus.ProjektAuftrag
+                Case TypAuftragStatus.StatusAuftragBestätigung, TypAuftragStatus.StatusAuftragBestätigung
                     strSonstKey = .Item("Anzeige_AuftragNr").ToString
-                Case TypAuftragStatus.Schlussrechnung
+                Case TypAuftragStatus.StatusSchlußRechnung
                     strSonstKey = .Item("RechnungNr").ToString
             End Select
             If .Item("Drucktextelkz").ToString = "" Then
@@ -291,7 +291,7 @@ Public Class clsProjektauftragDatenProvider
             Sachbearbeiter = .Item("Sachbearbeiter").ToString
             Bauleiter = .Item("Bauleiter").ToString
             Verkäufer = .Item("Verkäufer").ToString
-            If VorgangStatus = TypAuftragStatus.Abschlagsrechnung Then
+            If VorgangStatus = TypAuftragStatus.StatusAbschlagRechnung Then
                 objdsTemp = SqlConnect.OpenDataset(objSQLConnection, "SELECT * FROM Auftrag_Rechnungen WHERE Rechnung_AuftragNr='" & VorgangNr & "' AND RechnungNr='" & strSonstKeySQL & "'")
                 MWSTArt = objdsTemp.Tables(0).Rows(0).Item("MWSTArt")
 
@@ -303,22 +303,22 @@ Public Class clsProjektauftragDatenProvider
             Else
                 Abgabetermin = .Item("Abgabetermin")
             End If
-            Paragraph35aRechnung = ((VorgangStatus = TypAuftragStatus.Abschlagsrechnung OrElse VorgangStatus = TypAuftragStatus.Schlussrechnung) AndAlso .Item("Par35aTextDrucken"))
+            Paragraph35aRechnung = ((VorgangStatus = TypAuftragStatus.StatusAbschlagRechnung OrElse VorgangStatus = TypAuftragStatus.StatusSchlußRechnung) AndAlso .Item("Par35aTextDrucken"))
 
-            If AuftragLoadSonstigeDaten(VorgangNr, TypSonstigeAuftragsDaten.RechnungsKopf, strSQL, , AuftragStatus, "", Me.MehrereAngeboteMöglich) Then
+            If evrovanProjektauftragSonstigeDaten.AuftragLoadSonstigeDaten(VorgangNr, evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.RechnungsAbschlußUnterdrücken, strSQL, , AuftragStatus, "", Me.MehrereAngeboteMöglich) Then
                 RechnungsabschlußUnterdrücken = True
             Else
                 RechnungsabschlußUnterdrücken = False
             End If
 
             If ProgVars.SachbearbeiterProStatus Then
-                If AuftragLoadSonstigeDaten(VorgangNr, TypSonstigeAuftragsDaten.SachbearbeiterProStatus, strSQL, SonstKey, AuftragStatus, "", Me.MehrereAngeboteMöglich) Then
+                If evrovanProjektauftragSonstigeDaten.AuftragLoadSonstigeDaten(VorgangNr, evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.Sachbearbeiter, strSQL, SonstKey, AuftragStatus, "", Me.MehrereAngeboteMöglich) Then
                     Sachbearbeiter = strSQL
                 End If
             End If
 
             Try
-                If AuftragLoadSonstigeDaten(VorgangNr, TypSonstigeAuftragsDaten.SkontoFestZuMonatsende, strSQL) Then
+                If evrovanProjektauftragSonstigeDaten.AuftragLoadSonstigeDaten(VorgangNr, evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.SkontozielZumMonatsende, strSQL) Then
                     SkontozielZuMonatsende = (Val(strSQL) <> 0)
                 Else
                     SkontozielZuMonatsende = False
@@ -334,7 +334,7 @@ Public Class clsProjektauftragDatenProvider
             objPlatzHalterErsetzen.SkontoSatz = SkontoSatz
             Skontoziel = NZ(.Item("SkontoZiel"))
             Try
-                If AuftragLoadSonstigeDaten(VorgangNr, TypSonstigeAuftragsDaten.ZahlzielFestZuMonatsende, strSQL) Then
+                If evrovanProjektauftragSonstigeDaten.AuftragLoadSonstigeDaten(VorgangNr, evrovanProjektauftragSonstigeDaten.TypSonstigeAuftragsDaten.ZahlzielZumMonatsende, strSQL) Then
                     ZahlzielZuMonatsende = (Val(strSQL) <> 0)
                 Else
                     ZahlzielZuMonatsende = False
@@ -344,7 +344,7 @@ Public Class clsProjektauftragDatenProvider
             End Try
 
             Zahlungsziel = NZ(.Item("Zahlungsziel"))
-            If MWSTArt = TypMWSTArt.KeineUmsatzsteuer Then
+            If MWSTArt = Quatero.Basis.evrovanProjektauftrag.TypMWSTArt.RechnungOhneMehrwertsteuer Then
                 MWSTSatzVoll = 0
             Else
                 MWSTSatzVoll = .Item("UST")
@@ -441,11 +441,11 @@ Public Class clsProjektauftragDatenProvider
         End If
         Dim intGefundeneTexte = 0
 
-        evrovanProjektauftrag.LoadAuftragZusatzText(objSQLConnection, VorgangNr, evrovanProjektauftrag.TypGAEBZusatzTextArt.ZusatzVortextProj, objDSZusatzVortext)
+        evrovanProjektauftrag.LoadAuftragZusatzText(objSQLConnection, VorgangNr, evrovanProjektauftrag.TypGAEBZusatzTextArt.Zusatztext, objDSZusatzVortext)
 
-        evrovanProjektauftrag.LoadAuftragZusatzText(objSQLConnection, VorgangNr, evrovanProjektauftrag.TypGAEBZusatzTextArt.RIBVorspannProj, objDSRIBVorspann)
+        evrovanProjektauftrag.LoadAuftragZusatzText(objSQLConnection, VorgangNr, evrovanProjektauftrag.TypGAEBZusatzTextArt.RIB_Vorspann, objDSRIBVorspann)
 
-        evrovanProjektauftrag.LoadAuftragZusatzText(objSQLConnection, VorgangNr, evrovanProjektauftrag.TypGAEBZusatzTextArt.RIBNachspannProj, objDSRIBNachspann)
+        evrovanProjektauftrag.LoadAuftragZusatzText(objSQLConnection, VorgangNr, evrovanProjektauftrag.TypGAEBZusatzTextArt.RIB_Nachspann, objDSRIBNachspann)
 
 
         If objDSZusatzVortext.Tables(0).Rows.Count > 0 Then intGefundeneTexte = 1
@@ -453,7 +453,7 @@ Public Class clsProjektauftragDatenProvider
         If objDSRIBNachspann.Tables(0).Rows.Count > 0 Then intGefundeneTexte += 4
         If intGefundeneTexte > 0 Then
             If intAntwortAusgabeVorhandeneGAEBTexte = 0 Then
-                intGefundeneTexte = WähleOptionen("Erweiterte Textausgabe...", "...für Projektauftrag " & AuftragNr, intGefundeneTexte, intGefundeneTexte Xor (1 + 2 + 4),
+                intGefundeneTexte = UtilForm.WähleOptionen("Erweiterte Textausgabe...", "...für Projektauftrag " & AuftragNr, intGefundeneTexte, intGefundeneTexte Xor (1 + 2 + 4),
                                                   "Zusatzvortext", "RIB Vorspann", "Zusatzschlußtext")
                 If intGefundeneTexte = 0 Then
                     intAntwortAusgabeVorhandeneGAEBTexte = -1
@@ -872,7 +872,7 @@ Public Class clsProjektauftragDatenProvider
         TaxChild = Nothing
         SettlementChild = Nothing
 
-        AuftragsDaten.AddToZUGFeRDDocument(Document, Nothing, Me.DruckDatum)
+        AuftragsDaten.AddToDocument(Document, Nothing, Me.DruckDatum)
 
 
         ChildElement.AppendChild(Document.CreateElement("ram:IncludedSupplyChainTradeLineItem", strReusableAggregateBusinessInformationEntity))

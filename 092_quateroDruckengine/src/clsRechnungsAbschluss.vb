@@ -107,21 +107,21 @@ Public MustInherit Class clsRechnungsAbschlussElement
                     ' The total is treated as gross: net is rounded to cents and VAT is the
                     ' remainder, so net plus VAT always equals the total. Example: 119.00 at rate
                     ' 0.19 gives net 100.00 and VAT 19.00.
-                    StdPlatzhalterErsetzen = Replace(StdPlatzhalterErsetzen, "[MWSTBetrag]", DruckFormate.FormatWährung(GesamtSumme - SetNachkomma(GesamtSumme / (1 + DatenProvider.MWSTSatzVoll), 2)), Compare:=CompareMethod.Text)
-                    StdPlatzhalterErsetzen = Replace(StdPlatzhalterErsetzen, "[BN_Betrag]", DruckFormate.FormatWährung(SetNachkomma(GesamtSumme / (1 + DatenProvider.MWSTSatzVoll), 2)), Compare:=CompareMethod.Text)
+                    StdPlatzhalterErsetzen = Replace(StdPlatzhalterErsetzen, "[MWSTBetrag]", DruckFormate.FormatWährung(GesamtSumme - Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(GesamtSumme / (1 + DatenProvider.MWSTSatzVoll), 2)), Compare:=CompareMethod.Text)
+                    StdPlatzhalterErsetzen = Replace(StdPlatzhalterErsetzen, "[BN_Betrag]", DruckFormate.FormatWährung(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(GesamtSumme / (1 + DatenProvider.MWSTSatzVoll), 2)), Compare:=CompareMethod.Text)
                     StdPlatzhalterErsetzen = Replace(StdPlatzhalterErsetzen, "[BN_Bez]", DruckFormate.PH_BN_Text_Netto, Compare:=CompareMethod.Text)
                 Else
                     ' The total is treated as net: 100.00 at rate 0.19 gives VAT 19.00 and gross
                     ' 119.00.
-                    StdPlatzhalterErsetzen = Replace(StdPlatzhalterErsetzen, "[MWSTBetrag]", DruckFormate.FormatWährung(SetNachkomma(GesamtSumme * DatenProvider.MWSTSatzVoll, 2)), Compare:=CompareMethod.Text)
-                    StdPlatzhalterErsetzen = Replace(StdPlatzhalterErsetzen, "[BN_Betrag]", DruckFormate.FormatWährung(SetNachkomma(GesamtSumme * DatenProvider.MWSTSatzVoll, 2) + GesamtSumme), Compare:=CompareMethod.Text)
+                    StdPlatzhalterErsetzen = Replace(StdPlatzhalterErsetzen, "[MWSTBetrag]", DruckFormate.FormatWährung(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(GesamtSumme * DatenProvider.MWSTSatzVoll, 2)), Compare:=CompareMethod.Text)
+                    StdPlatzhalterErsetzen = Replace(StdPlatzhalterErsetzen, "[BN_Betrag]", DruckFormate.FormatWährung(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(GesamtSumme * DatenProvider.MWSTSatzVoll, 2) + GesamtSumme), Compare:=CompareMethod.Text)
                     StdPlatzhalterErsetzen = Replace(StdPlatzhalterErsetzen, "[BN_Bez]", DruckFormate.PH_BN_Text_Brutto, Compare:=CompareMethod.Text)
                 End If
             Case 3, 4
                 'Keine MWST
             Case 2 'MWSTArt_Netto
-                StdPlatzhalterErsetzen = Replace(StdPlatzhalterErsetzen, "[MWSTBetrag]", DruckFormate.FormatWährung(GesamtSumme - SetNachkomma(GesamtSumme / (1 + DatenProvider.MWSTSatzVoll), 2)), Compare:=CompareMethod.Text)
-                StdPlatzhalterErsetzen = Replace(StdPlatzhalterErsetzen, "[BN_Betrag]", DruckFormate.FormatWährung(SetNachkomma(GesamtSumme / (1 + DatenProvider.MWSTSatzVoll), 2)), Compare:=CompareMethod.Text)
+                StdPlatzhalterErsetzen = Replace(StdPlatzhalterErsetzen, "[MWSTBetrag]", DruckFormate.FormatWährung(GesamtSumme - Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(GesamtSumme / (1 + DatenProvider.MWSTSatzVoll), 2)), Compare:=CompareMethod.Text)
+                StdPlatzhalterErsetzen = Replace(StdPlatzhalterErsetzen, "[BN_Betrag]", DruckFormate.FormatWährung(Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(GesamtSumme / (1 + DatenProvider.MWSTSatzVoll), 2)), Compare:=CompareMethod.Text)
                 StdPlatzhalterErsetzen = Replace(StdPlatzhalterErsetzen, "[BN_Bez]", DruckFormate.PH_BN_Text_Netto, Compare:=CompareMethod.Text)
         End Select
     End Function
@@ -154,7 +154,7 @@ Public Class clsRechAbschlussNachlass
         ' Menge is a fraction and the result is added, so a deduction needs a negative value:
         ' 1000.00 with -0.03 gives -30.00 and a total of 970.00. This element's own total already
         ' includes the discount, so [Summe] in its text shows 970.00.
-        dblNachlass = SetNachkomma(GesamtSumme * Menge, 2)
+        dblNachlass = Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(GesamtSumme * Menge, 2)
         GesamtSumme += dblNachlass
     End Sub
 End Class
@@ -182,7 +182,7 @@ Public Class clsRechAbschlussMWST
     Overrides Sub ElementBerechnen()
         ' Example: 970.00 with Menge 0.19 gives 184.30; as GP this raises the running total to
         ' 1154.30.
-        dblMWSTBetrag = SetNachkomma(GesamtSumme * Menge, 2)
+        dblMWSTBetrag = Quatero.Basis.Datentypen.UtilDouble.SetNachkomma(GesamtSumme * Menge, 2)
         dblBruttoBetrag = GesamtSumme + dblMWSTBetrag
     End Sub
 

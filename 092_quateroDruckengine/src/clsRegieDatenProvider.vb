@@ -287,7 +287,7 @@ Public Class clsRegieDatenProvider
             Else
                 Vortext = dr("Vortext").ToString
             End If
-            Schlußtext = dr("Schlußtext").ToString
+            Schlußtext = dr("SchlussText").ToString
             Zahltext = dr("Zahlbedingung").ToString
             ' A null value gives 0 blank lines. The Merker keeps a copy of the loaded value.
             LeerzeilenZwischenPositionen = NotDBNull(dr("Leerzeilen"), 0.0)

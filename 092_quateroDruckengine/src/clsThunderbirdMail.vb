@@ -71,7 +71,7 @@ Public Class clsThunderbirdMail
 
         If (strRet = "") Then
             'nicht da!
-            EvrovanMsgBox.Show("In den Vorgaben fehlt die Konfiguration des Thunderbird Programmpfads. Email senden wird abgebrochen.", vbEntscheidung + vbKritisch)
+            EvrovanMsgBox.Show("In den Vorgaben fehlt die Konfiguration des Thunderbird Programmpfads. Email senden wird abgebrochen.", EvrovanMsgBoxStyle.PictureCritical)
             Return (False)
         End If
 

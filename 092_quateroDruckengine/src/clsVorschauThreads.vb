@@ -69,7 +69,7 @@ Public Class clsVorschauThreads
     ''' </summary>
     ''' <param name="D">Datenempfänger als Basis für dieAusgabeaufbereitung der Vorschaudatei</param>
     Public Sub ThreadVorschau(ByVal D As clsLLDruckDatenEmpfänger)
-        ProgVars().AddDebug(DebugOutput.TypDebugMeldungsArt.Call_Return, ">>ThreadVorschau")
+        ProgVars().AddDebug(DebugOutput.TypDebugMeldungsArt.DetailInfo, ">>ThreadVorschau")
         Dim objThread As Threading.Thread
         objThread = New Thread(AddressOf D.ErstelleVorschauDateiFürPreview)
         intAktiv += 1
@@ -88,7 +88,7 @@ Public Class clsVorschauThreads
         End If
         objThread.Start()
         objColAktiveThreads.Add(objThread, D.ThreadKey)
-        ProgVars().AddDebug(DebugOutput.TypDebugMeldungsArt.Call_Return, "ThreadVorschau>>")
+        ProgVars().AddDebug(DebugOutput.TypDebugMeldungsArt.DetailInfo, "ThreadVorschau>>")
     End Sub
     ''' <summary>
     ''' Geht die Collection der vorgeschriebenen Threads durch, 
@@ -122,7 +122,7 @@ Public Class clsVorschauThreads
             TreeViewNode.DruckDatenEmpfänger.ThreadGestartet = True
             ThreadVorschau(TreeViewNode.DruckDatenEmpfänger)
         Else
-            EvrovanMsgBox.Show("Bitte ein wenig geduld. Die Vorschaudatei wird erstellt!", EvrovanMsgBoxStyle.Information, "quatero - Druckvorschau")
+            EvrovanMsgBox.Show("Bitte ein wenig geduld. Die Vorschaudatei wird erstellt!", EvrovanMsgBoxStyle.PictureInformation, "quatero - Druckvorschau")
         End If
     End Sub
     ''' <summary>

@@ -7,6 +7,10 @@ Public Class evrovanBenutzerVarsGridView
     Inherits System.Windows.Forms.DataGridView
     Implements IFormGestaltungLoadSave
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
     Private intFormNummer As Integer
     Private intVorlageNr As Integer
     Property DatenProvider As clsBaseLLDatenProvider Implements IFormGestaltungLoadSave.DatenProvider

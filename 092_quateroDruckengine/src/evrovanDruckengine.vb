@@ -149,7 +149,7 @@ Public Class evrovanDruckengine
     ''' then purchase orders.
     ''' </summary>
     Private Sub DruckTimer_Tick(ByVal obj As Object, ByVal e As EventArgs)
-        ProgVars.AddDebug(TypDebugMeldungsArt.DebugEntwicklung, ">>DruckTimer_Tick")
+        ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, ">>DruckTimer_Tick")
         Dim D As clsProjektZuDrucken
         Dim Drt As clsBaseLLDatenProvider
         TryCast(obj, Timer).Stop()
@@ -192,7 +192,7 @@ Public Class evrovanDruckengine
         objColRegieDatenAufzubereiten = New Collection
         objColBestellungDatenAufzubereiten = New Collection
 
-        ProgVars.AddDebug(TypDebugMeldungsArt.DebugEntwicklung, "DruckTimer_Tick>>")
+        ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, "DruckTimer_Tick>>")
 
     End Sub
 
@@ -391,7 +391,7 @@ Public Class evrovanDruckengine
                 ' This uses the connection from GetSqlCon, not the connection of the running
                 ' asynchronous command.
                 Dim Eingrenzung As New Quatero.Projektauftrag.Datenzugriff.clsBuchungEingrenzung(Quatero.Basis.Datenbank.SqlConnect.GetSqlCon, strProgID, .AuftragNr, .AuftragStatus, .SonstKey, .MehrereAngeboteMöglich, True, 1)
-                Dim DP As New clsProjektauftragDatenProvider(.AuftragNr, .SonstKey, .AuftragStatus, .VorlageNr, Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypMengenHerkunft.Auftrag, Nothing)
+                Dim DP As New clsProjektauftragDatenProvider(.AuftragNr, .SonstKey, .AuftragStatus, .VorlageNr, Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypMengenHerkunft.MengeAusMengenSpalte, Nothing)
                 DP.evrovanDruckengine = Me
                 DP.AnzeigeLongKey = objD.AnzeigeLongKey
                 DP.MehrereAngeboteMöglich = objD.MehrereAngeboteMöglich
@@ -416,9 +416,9 @@ Public Class evrovanDruckengine
                 DP.SetBuchungEingrenzung(Eingrenzung)
                 DP.DruckDatum = objD.DruckDatum
                 DP.AnzahlExemplare = objD.AnzahlExemplare
-                ProgVars.AddDebug(TypDebugMeldungsArt.DebugEntwicklung, "vor AddDocument")
+                ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, "vor AddDocument")
                 objDrkAllgemein.AddDocument(DP, ProgVars.GetNodeText(DP))
-                ProgVars.AddDebug(TypDebugMeldungsArt.DebugEntwicklung, "nach AddDocument")
+                ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, "nach AddDocument")
                 DP = Nothing
             End With
         Catch ex As Exception
@@ -433,7 +433,7 @@ Public Class evrovanDruckengine
     ''' </summary>
     Private Sub HandleCallback(ByVal result As IAsyncResult)
         Dim objD As clsProjektZuDrucken = CType(result.AsyncState, clsProjektZuDrucken)
-        ProgVars.AddDebug(TypDebugMeldungsArt.DebugNormalBenutzerinfo, "Ende Abfrage Druckdaten aufbereiten " & objD.AuftragNr)
+        ProgVars.AddDebug(TypDebugMeldungsArt.Info, "Ende Abfrage Druckdaten aufbereiten " & objD.AuftragNr)
         objD.Command.EndExecuteNonQuery(result)
         objD.Command.Connection.Close()
         objD.Command = Nothing
@@ -582,7 +582,7 @@ Public Class evrovanDruckengine
     End Sub
 
     Public Function AusgabeRegievorgang(ByVal ProgID As String, ByVal VorgangNr As String, ByVal VorgangStatus As Integer, ByVal AusgabeModus As clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus, ByVal FormNummer As Integer, ByVal VorlageNr As Integer, ByVal FormFürUnterschrifterfassung As Form) As Integer
-        Return AusgabeRegievorgang(ProgID, VorgangNr, VorgangStatus, AusgabeModus, FormNummer, VorlageNr, FormFürUnterschrifterfassung, TypPreviewAnzeigeOptionen.TypPreviewOptionen)
+        Return AusgabeRegievorgang(ProgID, VorgangNr, VorgangStatus, AusgabeModus, FormNummer, VorlageNr, FormFürUnterschrifterfassung, TypPreviewAnzeigeOptionen.AlleMöglichkeiten)
     End Function
 
     Public Function AusgabeRegievorgang(ByVal ProgID As String, ByVal VorgangNr As String, ByVal VorgangStatus As Integer, ByVal AusgabeModus As clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus, ByVal FormNummer As Integer, ByVal VorlageNr As Integer, ByVal FormFürUnterschrifterfassung As Form, ByVal VorschauAnsichtOptionen As TypPreviewAnzeigeOptionen, Optional ByVal Adr1Unterdrücken As Boolean = False, Optional ByVal Adr2Unterdrücken As Boolean = False, Optional ByVal Adr3Unterdrücken As Boolean = False, Optional ByVal Adr4Unterdrücken As Boolean = False) As Integer
@@ -622,7 +622,7 @@ Public Class evrovanDruckengine
     End Sub
 
     Public Function AusgabeBestellung(ByVal BestDatenProvider As clsBaseLLDatenProvider, ByVal AusgabeModus As clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus, ByVal FormNummer As Integer, ByVal VorlageNr As Integer, ByVal AnzahlExemplare As Integer, ByVal DruckDatum As Date) As Integer
-        Return AusgabeBestellung(BestDatenProvider, AusgabeModus, FormNummer, VorlageNr, TypPreviewAnzeigeOptionen.TypPreviewOptionen, Nothing, AnzahlExemplare, DruckDatum)
+        Return AusgabeBestellung(BestDatenProvider, AusgabeModus, FormNummer, VorlageNr, TypPreviewAnzeigeOptionen.AlleMöglichkeiten, Nothing, AnzahlExemplare, DruckDatum)
     End Function
 
     ''' <summary>
@@ -714,9 +714,9 @@ Public Class evrovanDruckengine
                             ' Only progress invoices, settlement offers, and final invoices that
                             ' carry a SonstKey are offered for posting. Or evaluates all three
                             ' tests.
-                            If Dkt.AuftragStatus = Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Abschlagsrechnung _
+                            If Dkt.AuftragStatus = Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.StatusAbschlagRechnung _
                                Or Dkt.AuftragStatus = Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Abrechnungsangebot _
-                               Or (Dkt.AuftragStatus = Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Schlussrechnung And Dkt.SonstKey <> "") Then
+                               Or (Dkt.AuftragStatus = Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.StatusSchlußRechnung And Dkt.SonstKey <> "") Then
                                 Dkt.DebiBuchenFensterGezeigt = True
                                 ProjektBuchung.Vorgänge.Add(New Buchungen.evrovanBuchungVorgang(Dkt))
                                 colProjekt.Add(Dkt)
@@ -733,7 +733,7 @@ Public Class evrovanDruckengine
                 If ProjektBuchung.Vorgänge.Count > 0 AndAlso ProjektBuchung.WähleBuchungen Then
                     Dim objKost As New Kostenueberwachung.Datenzugriff.KostenüberwachungAufrufStoredProcs
                     Dim objDebi As New Debitoren.Allgemein.DebiAllgemeinConnect
-                    ProgVars.AddDebug(TypDebugMeldungsArt.DebugNormalBenutzerinfo, ProjektBuchung.Vorgänge.Count & " Vorgänge für Debi Buchung")
+                    ProgVars.AddDebug(TypDebugMeldungsArt.Info, ProjektBuchung.Vorgänge.Count & " Vorgänge für Debi Buchung")
 
                     objKost.Connection = Basis.Datenbank.SqlConnect.GetSqlConNeu
                     Dim T As Quatero.ProjektRegieauftrag.Basis.TypTeilbetrag
@@ -782,8 +782,8 @@ Public Class evrovanDruckengine
                                                                                                      Dkt.GesamtHW_VorABRech.Netto,
                                                                                                      Dkt.GesamtHW_VorABRech.Brutto,
                                                                                                      absBuchung.StatistikBemerkung,
-                                                                                                     Adressen.Allgemein.AdrGruppe.Standardadressen,
-                                                                                                     Adressen.Allgemein.AdrGruppe.Standardadressen, Dkt.objAdr1.Nummer)
+                                                                                                     Adressen.Allgemein.AdrGruppe.Kunde,
+                                                                                                     Adressen.Allgemein.AdrGruppe.Kunde, Dkt.objAdr1.Nummer)
                             Else
                                 Adressen.Allgemein.AdrConnect.AdrStatistikBuchen(Dkt.objAdr1.Nummer,
                                                                                                      Dkt.DruckDatum,
@@ -794,8 +794,8 @@ Public Class evrovanDruckengine
                                                                                                      Dkt.GesamtHW_NachABRech.Netto,
                                                                                                      Dkt.GesamtHW_NachABRech.Brutto,
                                                                                                      absBuchung.StatistikBemerkung,
-                                                                                                     Adressen.Allgemein.AdrGruppe.Standardadressen,
-                                                                                                     Adressen.Allgemein.AdrGruppe.Standardadressen, Dkt.objAdr1.Nummer)
+                                                                                                     Adressen.Allgemein.AdrGruppe.Kunde,
+                                                                                                     Adressen.Allgemein.AdrGruppe.Kunde, Dkt.objAdr1.Nummer)
                             End If
                             Dim ai As Integer
                             Dim aObj
@@ -806,7 +806,7 @@ Public Class evrovanDruckengine
                             For ai = 2 To 3
                                 aObj = Choose(ai, Nothing, Dkt.objAdr2, Dkt.objAdr3)
                                 If aObj.Nummer > 0 And aObj.Nummer <> Dkt.objAdr1.Nummer Then
-                                    Adressen.Allgemein.AdrConnect.AdrStatistikBuchen(aObj.Nummer, Dkt.DruckDatum, Dkt.Herkunft + 1, Dkt.AuftragStatus, Dkt.VorgangNr, Dkt.SonstKey, Dkt.GesamtHW_NachABRech.Netto, Dkt.GesamtHW_NachABRech.Brutto, ProjektBuchung.Vorgänge(k - 1).StatistikBemerkung, Adressen.Allgemein.AdrGruppe.Standardadressen, Adressen.Allgemein.AdrGruppe.Standardadressen, Dkt.objAdr1.Nummer)
+                                    Adressen.Allgemein.AdrConnect.AdrStatistikBuchen(aObj.Nummer, Dkt.DruckDatum, Dkt.Herkunft + 1, Dkt.AuftragStatus, Dkt.VorgangNr, Dkt.SonstKey, Dkt.GesamtHW_NachABRech.Netto, Dkt.GesamtHW_NachABRech.Brutto, ProjektBuchung.Vorgänge(k - 1).StatistikBemerkung, Adressen.Allgemein.AdrGruppe.Kunde, Adressen.Allgemein.AdrGruppe.Kunde, Dkt.objAdr1.Nummer)
                                 End If
                                 aObj = Nothing
                             Next
@@ -817,7 +817,7 @@ Public Class evrovanDruckengine
                         If absBuchung.KostenüberwachungBuchen AndAlso absBuchung.KostenüberwachungKST <> "" Then
 
                             ' gutschrift bei einem PA
-                            If Dkt.AuftragStatus = Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.Abschlagsrechnung Then
+                            If Dkt.AuftragStatus = Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.StatusAbschlagRechnung Then
                                 objKost.AddBuchungGutschriftAusDebitoren(IIf(Dkt.Herkunft = 0, "R", "P") _
                                                                   , Dkt.AuftragNr _
                                                                   , Date.Today, absBuchung.KostenüberwachungKST, Dkt.GesamtHW_NachABRech.Netto, Dkt.GesamtHW_NachABRech.Brutto, "GS Nr.: " & absBuchung.SonstKey _
@@ -1017,7 +1017,7 @@ Public Class evrovanDruckengine
         strProgID = ProgID
         If FormNummer = 1605 Then
             Dim obj As New clsSollIstSummenUebersicht(ProgID, VorlageNr)
-            obj.VorschauAnsichtOptionen = TypPreviewAnzeigeOptionen.TypPreviewOptionen
+            obj.VorschauAnsichtOptionen = TypPreviewAnzeigeOptionen.AlleMöglichkeiten
             objColRegieDatenAufzubereiten.Add(obj)
         End If
     End Sub
@@ -1040,7 +1040,7 @@ Public Class evrovanDruckengine
             objInfoFrm = New frmInfoFenster
         End If
         strProgID = ProgID
-        DP.VorschauAnsichtOptionen = TypPreviewAnzeigeOptionen.TypPreviewOptionen
+        DP.VorschauAnsichtOptionen = TypPreviewAnzeigeOptionen.AlleMöglichkeiten
         objColRegieDatenAufzubereiten.Add(DP)
 
 

@@ -43,7 +43,7 @@ Public Class clsLLMasterDetailDruckdatenEmpfänger
              ProgVars.GetDateinameAllgemein(VorlageSchachtInfo.FormatDatei))
 
         Else
-            Quatero.Basis.Forms.EvrovanMsgBox.Show("Vorlage '" & ProgVars.GetDateinameAllgemein(VorlageSchachtInfo.FormatDatei) & "' nicht gefunden!", Quatero.Basis.Forms.EvrovanMsgBoxStyle.OkOnly)
+            Quatero.Basis.Forms.EvrovanMsgBox.Show("Vorlage '" & ProgVars.GetDateinameAllgemein(VorlageSchachtInfo.FormatDatei) & "' nicht gefunden!", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
 
         Me.DatenProvider.LL = Nothing

@@ -80,7 +80,7 @@ Partial Class frmEditHierarchieSettings
         Me.cmdGruppierteAnzeige.Location = New System.Drawing.Point(12, 3)
         Me.cmdGruppierteAnzeige.Name = "cmdGruppierteAnzeige"
         Me.cmdGruppierteAnzeige.Size = New System.Drawing.Size(26, 24)
-        Me.cmdGruppierteAnzeige.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.cmdGruppierteAnzeige.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdGruppierteAnzeige.EvrovanClickOnEnter = False
         Me.cmdGruppierteAnzeige.EvrovanImageKey = "GruppierteAnsicht"
         Me.cmdGruppierteAnzeige.TabIndex = 1
@@ -93,7 +93,7 @@ Partial Class frmEditHierarchieSettings
         Me.cmdSortierteAnzeige.Location = New System.Drawing.Point(44, 3)
         Me.cmdSortierteAnzeige.Name = "cmdSortierteAnzeige"
         Me.cmdSortierteAnzeige.Size = New System.Drawing.Size(26, 24)
-        Me.cmdSortierteAnzeige.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.cmdSortierteAnzeige.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdSortierteAnzeige.EvrovanClickOnEnter = False
         Me.cmdSortierteAnzeige.EvrovanImageKey = "SortAufsteigend"
         Me.cmdSortierteAnzeige.TabIndex = 0

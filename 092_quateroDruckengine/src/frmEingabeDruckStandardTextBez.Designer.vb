@@ -84,7 +84,7 @@ Partial Class frmEingabeDruckStandardTextBez
         Me.cmdCancel.Location = New System.Drawing.Point(425, 84)
         Me.cmdCancel.Name = "cmdCancel"
         Me.cmdCancel.Size = New System.Drawing.Size(105, 32)
-        Me.cmdCancel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normal
+        Me.cmdCancel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmdCancel.EvrovanClickOnEnter = False
         Me.cmdCancel.EvrovanImageKey = Nothing
         Me.cmdCancel.TabIndex = 4
@@ -99,7 +99,7 @@ Partial Class frmEingabeDruckStandardTextBez
         Me.cmdOK.Location = New System.Drawing.Point(314, 84)
         Me.cmdOK.Name = "cmdOK"
         Me.cmdOK.Size = New System.Drawing.Size(105, 32)
-        Me.cmdOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normal
+        Me.cmdOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmdOK.EvrovanClickOnEnter = False
         Me.cmdOK.EvrovanImageKey = "OK"
         Me.cmdOK.TabIndex = 5

@@ -79,7 +79,7 @@ Partial Class frmEinstellungen
         Me.cmdZurück.Location = New System.Drawing.Point(590, 432)
         Me.cmdZurück.Name = "cmdZurück"
         Me.cmdZurück.Size = New System.Drawing.Size(105, 32)
-        Me.cmdZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.NormalButtonHeigth
+        Me.cmdZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmdZurück.EvrovanClickOnEnter = False
         Me.cmdZurück.EvrovanImageKey = ""
         Me.cmdZurück.TabIndex = 2
@@ -94,7 +94,7 @@ Partial Class frmEinstellungen
         Me.cmdSpeichern.Location = New System.Drawing.Point(479, 432)
         Me.cmdSpeichern.Name = "cmdSpeichern"
         Me.cmdSpeichern.Size = New System.Drawing.Size(105, 32)
-        Me.cmdSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.NormalButtonHeigth
+        Me.cmdSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmdSpeichern.EvrovanClickOnEnter = False
         Me.cmdSpeichern.EvrovanImageKey = "Speichern"
         Me.cmdSpeichern.TabIndex = 3
@@ -422,7 +422,7 @@ Partial Class frmEinstellungen
         Me.strFaxAbteilung.VorgabeInfoText = Nothing
         Me.strFaxAbteilung.VorgabeKey = "DRKE_Fax_Senderdept"
         Me.strFaxAbteilung.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Druckengine
-        Me.strFaxAbteilung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Textbox
+        Me.strFaxAbteilung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'strFaxFirmenbez
         '
@@ -435,7 +435,7 @@ Partial Class frmEinstellungen
         Me.strFaxFirmenbez.VorgabeInfoText = Nothing
         Me.strFaxFirmenbez.VorgabeKey = "DRKE_Fax_Sendercompany"
         Me.strFaxFirmenbez.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Druckengine
-        Me.strFaxFirmenbez.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Textbox
+        Me.strFaxFirmenbez.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'strFaxAbsendername
         '
@@ -448,7 +448,7 @@ Partial Class frmEinstellungen
         Me.strFaxAbsendername.VorgabeInfoText = Nothing
         Me.strFaxAbsendername.VorgabeKey = "DRKE_Fax_Sendername"
         Me.strFaxAbsendername.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Druckengine
-        Me.strFaxAbsendername.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Textbox
+        Me.strFaxAbsendername.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanLabel6
         '

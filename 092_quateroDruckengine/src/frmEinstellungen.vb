@@ -27,7 +27,7 @@ Public Class frmEinstellungen
         RegistryStr.SaveSetting(RegistrySection.Druckengine, "ThunderbirdEXE", ThunderBirdEXE.Text)
         RegistryStr.SaveSetting(RegistrySection.Druckengine, "LLDruckFitToPage", IIf(LLFitToPage.Checked, 1, 0))
 
-        ProgVars.AnzeigeZoomFaktor = Convert.ToInt32(DefaultZoomProzent.Value)
+        ProgVars.AnzeigeZoomFaktor = System.Convert.ToInt32(DefaultZoomProzent.Value)
         ProgVars.AlteKopfzeilenVerwenden = AlteKopfzeilen.Checked
         ProgVars.AlteFußzeilenVerwenden = AlteFußzeilen.Checked
         ProgVars.MailWieAusdruckBehandeln = blnEMailWieAusdruck.Checked

@@ -137,7 +137,7 @@ Partial Class frmFormgestaltung
         Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = Nothing
-        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.StandardUser
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.EvrovanSplitContainer1.TabIndex = 1
         '
         'AuswahlTree
@@ -237,7 +237,7 @@ Partial Class frmFormgestaltung
         Me.cmdEnde.Location = New System.Drawing.Point(13, 6)
         Me.cmdEnde.Name = "cmdEnde"
         Me.cmdEnde.Size = New System.Drawing.Size(105, 32)
-        Me.cmdEnde.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Middle
+        Me.cmdEnde.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmdEnde.EvrovanClickOnEnter = False
         Me.cmdEnde.EvrovanImageKey = ""
         Me.cmdEnde.TabIndex = 0

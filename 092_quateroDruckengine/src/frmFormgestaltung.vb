@@ -50,7 +50,7 @@ Public Class frmFormgestaltung
             AuswahlTree.SelectedNode = F
             SetNode(F)
         Catch ex As Exception
-            ProgVars.AddDebug(DebugOutput.TypDebugMeldungsArt.Fehler, "SetFormNummer: " & ex.Message)
+            ProgVars.AddDebug(DebugOutput.TypDebugMeldungsArt.ErrorMsg, "SetFormNummer: " & ex.Message)
         End Try
     End Sub
 
@@ -74,7 +74,7 @@ Public Class frmFormgestaltung
             SetNode(F)
 
         Catch ex As Exception
-            ProgVars.AddDebug(DebugOutput.TypDebugMeldungsArt.Fehler, "SetFormNummer: " & ex.Message)
+            ProgVars.AddDebug(DebugOutput.TypDebugMeldungsArt.ErrorMsg, "SetFormNummer: " & ex.Message)
         End Try
     End Sub
 

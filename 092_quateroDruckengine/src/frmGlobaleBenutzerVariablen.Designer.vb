@@ -52,7 +52,7 @@ Partial Class frmGlobaleBenutzerVariablen
         Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = Nothing
-        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.None
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.EvrovanSplitContainer1.TabIndex = 0
         '
         'EvrovanBenutzerVarsGridView1
@@ -73,7 +73,7 @@ Partial Class frmGlobaleBenutzerVariablen
         Me.cmdZurück.Location = New System.Drawing.Point(432, 12)
         Me.cmdZurück.Name = "cmdZurück"
         Me.cmdZurück.Size = New System.Drawing.Size(105, 32)
-        Me.cmdZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+        Me.cmdZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.cmdZurück.EvrovanClickOnEnter = False
         Me.cmdZurück.EvrovanImageKey = "OK"
         Me.cmdZurück.TabIndex = 0

@@ -140,7 +140,7 @@ Partial Class frmLLPreview
     Me.cmdShowTree.Location = New System.Drawing.Point(3, 15)
     Me.cmdShowTree.Name = "cmdShowTree"
     Me.cmdShowTree.Size = New System.Drawing.Size(31, 24)
-    Me.cmdShowTree.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+    Me.cmdShowTree.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
     Me.cmdShowTree.EvrovanClickOnEnter = False
     Me.cmdShowTree.EvrovanImageKey = Nothing
     Me.cmdShowTree.TabIndex = 17
@@ -174,7 +174,7 @@ Partial Class frmLLPreview
     Me.cmdOptionen.Location = New System.Drawing.Point(652, 15)
     Me.cmdOptionen.Name = "cmdOptionen"
     Me.cmdOptionen.Size = New System.Drawing.Size(26, 24)
-    Me.cmdOptionen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+    Me.cmdOptionen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
     Me.cmdOptionen.EvrovanClickOnEnter = False
     Me.cmdOptionen.EvrovanImageKey = "Einstellungen"
     Me.cmdOptionen.TabIndex = 15
@@ -198,7 +198,7 @@ Partial Class frmLLPreview
     Me.cmdExit.Location = New System.Drawing.Point(684, 15)
     Me.cmdExit.Name = "cmdExit"
     Me.cmdExit.Size = New System.Drawing.Size(26, 24)
-    Me.cmdExit.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+    Me.cmdExit.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
     Me.cmdExit.EvrovanClickOnEnter = False
     Me.cmdExit.EvrovanImageKey = "Exit"
     Me.cmdExit.TabIndex = 14
@@ -213,7 +213,7 @@ Partial Class frmLLPreview
     Me.AnzeigeInfo.EvrovanDataBoundProzentBox = False
     Me.AnzeigeInfo.EvrovanFormatEnabled = True
     Me.AnzeigeInfo.EvrovanFormatString = "0"
-    Me.AnzeigeInfo.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+    Me.AnzeigeInfo.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
     Me.AnzeigeInfo.EvrovanOnFocusCursorOnTextEnd = False
     Me.AnzeigeInfo.EvrovanOnFocusTextSelected = False
     Me.AnzeigeInfo.EvrovanProzentAusgabeAktivieren = False
@@ -231,7 +231,7 @@ Partial Class frmLLPreview
     Me.AktSeite.EvrovanDataBoundProzentBox = False
     Me.AktSeite.EvrovanFormatEnabled = True
     Me.AktSeite.EvrovanFormatString = "0"
-    Me.AktSeite.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+    Me.AktSeite.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
     Me.AktSeite.EvrovanOnFocusCursorOnTextEnd = False
     Me.AktSeite.EvrovanOnFocusTextSelected = False
     Me.AktSeite.EvrovanProzentAusgabeAktivieren = False
@@ -248,7 +248,7 @@ Partial Class frmLLPreview
     Me.cmdDrucken.Location = New System.Drawing.Point(506, 15)
     Me.cmdDrucken.Name = "cmdDrucken"
     Me.cmdDrucken.Size = New System.Drawing.Size(26, 24)
-    Me.cmdDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+    Me.cmdDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
     Me.cmdDrucken.EvrovanClickOnEnter = False
     Me.cmdDrucken.EvrovanImageKey = "Drucken"
     Me.cmdDrucken.TabIndex = 10
@@ -272,7 +272,7 @@ Partial Class frmLLPreview
     Me.cmdErsteSeite.Location = New System.Drawing.Point(214, 15)
     Me.cmdErsteSeite.Name = "cmdErsteSeite"
     Me.cmdErsteSeite.Size = New System.Drawing.Size(26, 24)
-    Me.cmdErsteSeite.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+    Me.cmdErsteSeite.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
     Me.cmdErsteSeite.EvrovanClickOnEnter = False
     Me.cmdErsteSeite.EvrovanImageKey = "PfeilErsterDatensatz"
     Me.cmdErsteSeite.TabIndex = 3
@@ -285,7 +285,7 @@ Partial Class frmLLPreview
     Me.cmdLetzteSeite.Location = New System.Drawing.Point(289, 15)
     Me.cmdLetzteSeite.Name = "cmdLetzteSeite"
     Me.cmdLetzteSeite.Size = New System.Drawing.Size(26, 24)
-    Me.cmdLetzteSeite.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+    Me.cmdLetzteSeite.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
     Me.cmdLetzteSeite.EvrovanClickOnEnter = False
     Me.cmdLetzteSeite.EvrovanImageKey = "PfeilLetzterDatensatz"
     Me.cmdLetzteSeite.TabIndex = 6
@@ -298,7 +298,7 @@ Partial Class frmLLPreview
     Me.cmdEinsZuEins.Location = New System.Drawing.Point(400, 15)
     Me.cmdEinsZuEins.Name = "cmdEinsZuEins"
     Me.cmdEinsZuEins.Size = New System.Drawing.Size(26, 24)
-    Me.cmdEinsZuEins.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+    Me.cmdEinsZuEins.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
     Me.cmdEinsZuEins.EvrovanClickOnEnter = False
     Me.cmdEinsZuEins.EvrovanImageKey = Nothing
     Me.cmdEinsZuEins.TabIndex = 9
@@ -312,7 +312,7 @@ Partial Class frmLLPreview
     Me.cmdPDF.Location = New System.Drawing.Point(581, 15)
     Me.cmdPDF.Name = "cmdPDF"
     Me.cmdPDF.Size = New System.Drawing.Size(26, 24)
-    Me.cmdPDF.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+    Me.cmdPDF.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
     Me.cmdPDF.EvrovanClickOnEnter = False
     Me.cmdPDF.EvrovanImageKey = "PDF"
     Me.cmdPDF.TabIndex = 13
@@ -325,7 +325,7 @@ Partial Class frmLLPreview
     Me.cmdSeiteZurück.Location = New System.Drawing.Point(239, 15)
     Me.cmdSeiteZurück.Name = "cmdSeiteZurück"
     Me.cmdSeiteZurück.Size = New System.Drawing.Size(26, 24)
-    Me.cmdSeiteZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+    Me.cmdSeiteZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
     Me.cmdSeiteZurück.EvrovanClickOnEnter = False
     Me.cmdSeiteZurück.EvrovanImageKey = "PfeilLinks"
     Me.cmdSeiteZurück.TabIndex = 4
@@ -338,7 +338,7 @@ Partial Class frmLLPreview
     Me.cmdZoomIn.Location = New System.Drawing.Point(350, 15)
     Me.cmdZoomIn.Name = "cmdZoomIn"
     Me.cmdZoomIn.Size = New System.Drawing.Size(26, 24)
-    Me.cmdZoomIn.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+    Me.cmdZoomIn.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
     Me.cmdZoomIn.EvrovanClickOnEnter = False
     Me.cmdZoomIn.EvrovanImageKey = "ZoomIn"
     Me.cmdZoomIn.TabIndex = 7
@@ -351,7 +351,7 @@ Partial Class frmLLPreview
     Me.cmdSpeichern.Location = New System.Drawing.Point(531, 15)
     Me.cmdSpeichern.Name = "cmdSpeichern"
     Me.cmdSpeichern.Size = New System.Drawing.Size(26, 24)
-    Me.cmdSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+    Me.cmdSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
     Me.cmdSpeichern.EvrovanClickOnEnter = False
     Me.cmdSpeichern.EvrovanImageKey = "Speichern"
     Me.cmdSpeichern.TabIndex = 11
@@ -364,7 +364,7 @@ Partial Class frmLLPreview
     Me.cmdZoomOut.Location = New System.Drawing.Point(375, 15)
     Me.cmdZoomOut.Name = "cmdZoomOut"
     Me.cmdZoomOut.Size = New System.Drawing.Size(26, 24)
-    Me.cmdZoomOut.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+    Me.cmdZoomOut.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
     Me.cmdZoomOut.EvrovanClickOnEnter = False
     Me.cmdZoomOut.EvrovanImageKey = "ZoomOut"
     Me.cmdZoomOut.TabIndex = 8
@@ -376,7 +376,7 @@ Partial Class frmLLPreview
     Me.cmdSeiteVor.Location = New System.Drawing.Point(264, 15)
     Me.cmdSeiteVor.Name = "cmdSeiteVor"
     Me.cmdSeiteVor.Size = New System.Drawing.Size(26, 24)
-    Me.cmdSeiteVor.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+    Me.cmdSeiteVor.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
     Me.cmdSeiteVor.EvrovanClickOnEnter = False
     Me.cmdSeiteVor.EvrovanImageKey = "PfeilRechts"
     Me.cmdSeiteVor.TabIndex = 5
@@ -390,7 +390,7 @@ Partial Class frmLLPreview
     Me.cmdEmail.Location = New System.Drawing.Point(556, 15)
     Me.cmdEmail.Name = "cmdEmail"
     Me.cmdEmail.Size = New System.Drawing.Size(26, 24)
-    Me.cmdEmail.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+    Me.cmdEmail.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
     Me.cmdEmail.EvrovanClickOnEnter = False
     Me.cmdEmail.EvrovanImageKey = "E-Mail"
     Me.cmdEmail.TabIndex = 12
@@ -476,7 +476,7 @@ Partial Class frmLLPreview
     Me.cmdUnterschrift.Location = New System.Drawing.Point(0, 0)
     Me.cmdUnterschrift.Name = "cmdUnterschrift"
     Me.cmdUnterschrift.Size = New System.Drawing.Size(150, 46)
-    Me.cmdUnterschrift.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+    Me.cmdUnterschrift.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
     Me.cmdUnterschrift.EvrovanClickOnEnter = False
     Me.cmdUnterschrift.EvrovanImageKey = Nothing
     Me.cmdUnterschrift.TabIndex = 0

@@ -58,20 +58,20 @@ Public Class frmLLPreview
   Private Sub SetAnsichtoptionen(ByVal AnsichtOptionen As quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen)
     Dim blnTmp As Boolean
 
-    blnTmp = (AnsichtOptionen And quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.SeitenZahlAnzeige) = quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.SeitenZahlAnzeige
+    blnTmp = (AnsichtOptionen And quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.SeiteXvonY) = quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.SeiteXvonY
     EvrovanLabel1.Visible = blnTmp
     AktSeite.Visible = blnTmp
     AnzeigeInfo.Visible = blnTmp
     EvrovanLabel2.Visible = blnTmp
 
-    blnTmp = (AnsichtOptionen And quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.SeitenWechsel) = quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.SeitenWechsel
+    blnTmp = (AnsichtOptionen And quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.SeitenNavButtons) = quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.SeitenNavButtons
     cmdErsteSeite.Visible = blnTmp
     cmdLetzteSeite.Visible = blnTmp
     cmdSeiteVor.Visible = blnTmp
     cmdSeiteZurück.Visible = blnTmp
     If ((AnsichtOptionen And quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.Speichern) = quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.Speichern) Then cmdSpeichern.Visible = VorschauTree.Nodes.Count = 1
-    cmdPDF.Visible = (AnsichtOptionen And quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.PDF) = quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.PDF
-    cmdEmail.Visible = (AnsichtOptionen And quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.eMail) = quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.eMail
+    cmdPDF.Visible = (AnsichtOptionen And quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.PDFErstellen) = quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.PDFErstellen
+    cmdEmail.Visible = (AnsichtOptionen And quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.eMailErstellen) = quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.eMailErstellen
 
     blnTmp = (AnsichtOptionen And quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.Drucken) = quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.Drucken
     cmdDrucken.Visible = blnTmp
@@ -115,15 +115,15 @@ Public Class frmLLPreview
   End Sub
 
   Public Sub VorschauAktualisieren(ByVal N As clsVorschauTreeViewNode)
-    ProgVars.AddDebug(TypDebugMeldungsArt.NachrichtUnwichtig, ">>VorschauAktualisieren")
+    ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, ">>VorschauAktualisieren")
 
     N.DruckDatenEmpfänger.EingabeParameterSpeichern(N)
     ' The receiver's preview view is detached while the file is rebuilt and reloaded afterwards.
     N.DruckDatenEmpfänger.PreviewForm.LLView.FileName = ""
     N.DruckDatenEmpfänger.ErstelleVorschauDateiFürPreview()
-    N.DruckDatenEmpfänger.PreviewForm.LLView.FileName = N.DruckDatenEmpfänger.VorschauDateiname
+    N.DruckDatenEmpfänger.PreviewForm.LLView.FileName = N.DruckDatenEmpfänger.DateinamePreviewDatei
 
-    ProgVars.AddDebug(TypDebugMeldungsArt.NachrichtUnwichtig, "VorschauAktualisieren>>")
+    ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, "VorschauAktualisieren>>")
   End Sub
 
   ''' <summary>
@@ -174,7 +174,7 @@ Public Class frmLLPreview
   End Sub
 
   Private Sub Druckergewählt(ByVal D As clsBaseDruckerSchacht, ByVal Eingrenzung As clsDruckEingrenzungen)
-    ProgVars.AddDebug(TypDebugMeldungsArt.NachrichtMittel, "Drucker zur Ausgabe gewählt " & D.GetDrucker(1, 1))
+    ProgVars.AddDebug(TypDebugMeldungsArt.Info, "Drucker zur Ausgabe gewählt " & D.GetDrucker(1, 1))
 
     ' Closes the StartLL from DruckerWählen before printing. Clearing the flag stops the Finally
     ' block there from calling EndLL a second time.
@@ -186,7 +186,7 @@ Public Class frmLLPreview
   End Sub
 
   Private Sub DruckerAusVorlageVerwenden(ByVal Eingrenzung As clsDruckEingrenzungen)
-    ProgVars.AddDebug(TypDebugMeldungsArt.NachrichtMittel, "Drucker aus Vorlage verwenden")
+    ProgVars.AddDebug(TypDebugMeldungsArt.Info, "Drucker aus Vorlage verwenden")
 
     If blnDruckenEndLLAufrufen Then
       CType(objColLetzteGewählteNodes.Item(1), clsVorschauTreeViewNode).DruckDatenEmpfänger.EndLL()
@@ -209,17 +209,17 @@ Public Class frmLLPreview
       C.DruckDatenEmpfänger.DatenProvider.DruckMaster.InitGedruckteVorgänge()
 
       ' Remembers which queued node owns the file now on screen, matched by preview file name.
-      If C.DruckDatenEmpfänger.VorschauDateiname = strAktDateiname Then
+      If C.DruckDatenEmpfänger.DateinamePreviewDatei = strAktDateiname Then
         objNode = C
       End If
 
       ' Without a chosen printer, each node uses its own template tray info.
       If Schachteinstellung Is Nothing Then
         'Schachteinstellung nach Druckerlandkarte
-        ProgVars.AddDebug(TypDebugMeldungsArt.NachrichtMittel, "Schachteinstellungen aus Formgestaltung verwenden")
+        ProgVars.AddDebug(TypDebugMeldungsArt.Info, "Schachteinstellungen aus Formgestaltung verwenden")
         C.DruckDatenEmpfänger.SchachteinstellungenFürAusdruck = C.DruckDatenEmpfänger.VorlageSchachtInfo
       Else
-        ProgVars.AddDebug(TypDebugMeldungsArt.NachrichtMittel, "individuelle Schachteinstellungen verwenden")
+        ProgVars.AddDebug(TypDebugMeldungsArt.Info, "individuelle Schachteinstellungen verwenden")
         'individuelle Schachteinstellung 
         Schachteinstellung.FormNummer = C.DruckDatenEmpfänger.DatenProvider.FormNummer
         Schachteinstellung.VorlageNr = C.DruckDatenEmpfänger.DatenProvider.VorlageNr
@@ -235,10 +235,10 @@ Public Class frmLLPreview
       objColVorgängeFürDruck.VerarbeiteOffeneJobs()
     End If
     ' The displayed file was part of this print run. It is reloaded under the receiver's current
-    ' VorschauDateiname. The tree node found under the old name takes that name as its key and
+    ' DateinamePreviewDatei. The tree node found under the old name takes that name as its key and
     ' file name, because later lookups use Nodes.Find on LLView.FileName.
     If Not objNode Is Nothing Then
-      LLView.FileName = objNode.DruckDatenEmpfänger.VorschauDateiname
+      LLView.FileName = objNode.DruckDatenEmpfänger.DateinamePreviewDatei
       objNode = CType(VorschauTree.Nodes.Find(strAktDateiname, True)(0), clsVorschauTreeViewNode)
       objNode.Name = LLView.FileName
       objNode.Vorschaudatei.Dateiname = LLView.FileName
@@ -287,9 +287,9 @@ Public Class frmLLPreview
     ' UpdateBar and VorschauFertigErstellt find nodes through Nodes.Find on these keys.
     objNode.Name = T.ThreadKey
 
-    objNodeDatei = New clsVorschauTreeViewNode(New clsBaseAusgabeErgebnis(1, 1, T.VorschauDateiname, True))
+    objNodeDatei = New clsVorschauTreeViewNode(New clsBaseAusgabeErgebnis(1, 1, T.DateinamePreviewDatei, True))
     objNodeDatei.DruckDatenEmpfänger = T
-    objNodeDatei.Name = T.VorschauDateiname
+    objNodeDatei.Name = T.DateinamePreviewDatei
     objNodeDatei.ImageKey = "VorschauWirdErstellt"
     objNodeDatei.SelectedImageKey = "VorschauWirdErstellt"
 
@@ -454,7 +454,7 @@ Public Class frmLLPreview
 
       ' With a single page, the paging buttons are hidden regardless of the provider's options.
       If LLView.PageCount = 1 Then
-        Anzeigeoptionen = Anzeigeoptionen And Not quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.SeitenWechsel
+        Anzeigeoptionen = Anzeigeoptionen And Not quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.SeitenNavButtons
       End If
 
       SetAnsichtoptionen(Anzeigeoptionen)
@@ -592,7 +592,7 @@ Public Class frmLLPreview
   Private Sub cmdPDF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPDF.Click
     objColLetzteGewählteNodes = New Collection
     For Each objN As clsVorschauTreeViewNode In VorschauTree.Nodes
-      If (objN.DruckDatenEmpfänger.DatenProvider.VorschauAnsichtOptionen And quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.PDF) = quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.PDF Then
+      If (objN.DruckDatenEmpfänger.DatenProvider.VorschauAnsichtOptionen And quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.PDFErstellen) = quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.PDFErstellen Then
         objColLetzteGewählteNodes.Add(objN)
       End If
     Next
@@ -627,7 +627,7 @@ Public Class frmLLPreview
   Private Sub cmdEmail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEmail.Click
     objColLetzteGewählteNodes = New Collection
     For Each objN As clsVorschauTreeViewNode In VorschauTree.Nodes
-      If (objN.DruckDatenEmpfänger.DatenProvider.VorschauAnsichtOptionen And quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.eMail) = quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.eMail Then
+      If (objN.DruckDatenEmpfänger.DatenProvider.VorschauAnsichtOptionen And quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.eMailErstellen) = quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.eMailErstellen Then
         objColLetzteGewählteNodes.Add(objN)
       End If
     Next
@@ -690,7 +690,7 @@ Public Class frmLLPreview
     Dim objEndCallBack As DelegateAbortThreads
 
     objEndCallBack = AddressOf EndThreads
-    UtilForm.SaveWindow(Me)
+    UtilForm.SaveWindow(Me, UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize)
 
 
     ' EndThreads is posted rather than called, so it runs after this handler returns.
@@ -855,7 +855,7 @@ Public Class frmLLPreview
         If (objVorschauN.DruckDatenEmpfänger.DatenProvider.VorschauAnsichtOptionen And quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.Drucken) = quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.Drucken Then
           objPopUp.AddItem("Drucken", "Drucken", AddressOf DruckerWählen)
         End If
-        If (objVorschauN.DruckDatenEmpfänger.DatenProvider.VorschauAnsichtOptionen And quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.PDF) = quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.PDF Then
+        If (objVorschauN.DruckDatenEmpfänger.DatenProvider.VorschauAnsichtOptionen And quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.PDFErstellen) = quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.PDFErstellen Then
           objPopUp.AddItem("PDF erstellen", "PDF", AddressOf PDFsErstellen)
         End If
 
@@ -875,7 +875,7 @@ Public Class frmLLPreview
         If (objVorschauN.DruckDatenEmpfänger.DatenProvider.VorschauAnsichtOptionen And quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.Speichern) = quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.Speichern Then
           objPopUp.AddItem("Excel Export", "Excel", AddressOf DatenExportieren)
         End If
-        If (objVorschauN.DruckDatenEmpfänger.DatenProvider.VorschauAnsichtOptionen And quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.eMail) = quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.eMail Then
+        If (objVorschauN.DruckDatenEmpfänger.DatenProvider.VorschauAnsichtOptionen And quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.eMailErstellen) = quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.eMailErstellen Then
           ' Mail is offered only when the template's tray info allows a PDF mail.
           If objVorschauN.DruckDatenEmpfänger.VorlageSchachtInfo.PDFMailMöglich Then
             objPopUp.AddItem("eMail", "E-Mail", AddressOf eMailErstellen)
@@ -980,7 +980,7 @@ Public Class frmLLPreview
 
     Try
       objN = CType(objColLetzteGewählteNodes.Item(1), clsVorschauTreeViewNode)
-      ProgVars.AddDebug(TypDebugMeldungsArt.NachrichtMittel, ">>PDF in Explorer anzeigen")
+      ProgVars.AddDebug(TypDebugMeldungsArt.Info, ">>PDF in Explorer anzeigen")
       If Not objN Is Nothing Then
         ' /select opens the folder with the file highlighted. The path is quoted so spaces work.
         Shell("explorer /e,/select,""" & objN.PDFDateiname & """", AppWinStyle.NormalFocus)
@@ -988,7 +988,7 @@ Public Class frmLLPreview
     Catch ex As Exception
       MsgBox(ex.Message)
     End Try
-    ProgVars.AddDebug(TypDebugMeldungsArt.NachrichtMittel, "PDF in Explorer anzeigen>>")
+    ProgVars.AddDebug(TypDebugMeldungsArt.Info, "PDF in Explorer anzeigen>>")
   End Sub
 
   Private Sub frmLLPreview_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -1032,7 +1032,7 @@ Public Class frmLLPreview
   Private Sub cmdDigitaleBaumappe_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdDigitaleBaumappe.Click
     objColLetzteGewählteNodes = New Collection
     For Each objN As clsVorschauTreeViewNode In VorschauTree.Nodes
-      If (objN.DruckDatenEmpfänger.DatenProvider.VorschauAnsichtOptionen And quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.PDF) = quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.PDF Then
+      If (objN.DruckDatenEmpfänger.DatenProvider.VorschauAnsichtOptionen And quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.PDFErstellen) = quatero.Druckengine.Interfaces.Datentypen.TypPreviewAnzeigeOptionen.PDFErstellen Then
         objColLetzteGewählteNodes.Add(objN)
       End If
     Next
@@ -1285,7 +1285,7 @@ Public Class frmLLPreview
         N.DruckDatenEmpfänger.ErstellePDF(strDateiname)
         strDateiname = N.DruckDatenEmpfänger.Dateiname_ErstelltePDF
         If N.DruckDatenEmpfänger.DatenProvider.ZUGFeRD_XML_MitPDF_Erstellen Then
-          ProgVars.AddDebug(TypDebugMeldungsArt.NachrichtUnwichtig, "Aufruf ZUGFeRD Datei erstellen")
+          ProgVars.AddDebug(TypDebugMeldungsArt.DetailInfo, "Aufruf ZUGFeRD Datei erstellen")
           ' With ZUGFeRD, the attachment becomes the file that GetZUGFeRDXMLDatei returns instead
           ' of the plain PDF.
           N.DruckDatenEmpfänger.DatenProvider.ZUGFeRD_XML_MitPDF_Dateiname = N.DruckDatenEmpfänger.DatenProvider.GetZUGFeRDXMLDatei(ProgVars, strDateiname)

@@ -96,7 +96,7 @@ Partial Class frmProjektRegieBuchenFrage
     Me.ExterneBemerkung.EvrovanDataBoundProzentBox = False
     Me.ExterneBemerkung.EvrovanFormatEnabled = False
     Me.ExterneBemerkung.EvrovanFormatString = "#,##0.00"
-    Me.ExterneBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.WertAbTausenderpunkte
+    Me.ExterneBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
     Me.ExterneBemerkung.EvrovanOnFocusCursorOnTextEnd = False
     Me.ExterneBemerkung.EvrovanProzentAusgabeAktivieren = False
     Me.ExterneBemerkung.EvrovanProzentText = "0,00000"
@@ -110,7 +110,7 @@ Partial Class frmProjektRegieBuchenFrage
     Me.DebiBemerkung.EvrovanDataBoundProzentBox = False
     Me.DebiBemerkung.EvrovanFormatEnabled = False
     Me.DebiBemerkung.EvrovanFormatString = "#,##0.00"
-    Me.DebiBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.WertAbTausenderpunkte
+    Me.DebiBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
     Me.DebiBemerkung.EvrovanOnFocusCursorOnTextEnd = False
     Me.DebiBemerkung.EvrovanProzentAusgabeAktivieren = False
     Me.DebiBemerkung.EvrovanProzentText = "0,00000"
@@ -190,7 +190,7 @@ Partial Class frmProjektRegieBuchenFrage
     Me.KundenBemerkung.EvrovanDataBoundProzentBox = False
     Me.KundenBemerkung.EvrovanFormatEnabled = False
     Me.KundenBemerkung.EvrovanFormatString = "#,##0.00"
-    Me.KundenBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.WertAbTausenderpunkte
+    Me.KundenBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
     Me.KundenBemerkung.EvrovanOnFocusCursorOnTextEnd = False
     Me.KundenBemerkung.EvrovanProzentAusgabeAktivieren = False
     Me.KundenBemerkung.EvrovanProzentText = "0,00000"
@@ -286,7 +286,7 @@ Partial Class frmProjektRegieBuchenFrage
     Me.cmdCancel.Location = New System.Drawing.Point(328, 437)
     Me.cmdCancel.Name = "cmdCancel"
     Me.cmdCancel.Size = New System.Drawing.Size(105, 32)
-    Me.cmdCancel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+    Me.cmdCancel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
     Me.cmdCancel.EvrovanClickOnEnter = False
     Me.cmdCancel.EvrovanImageKey = Nothing
     Me.cmdCancel.TabIndex = 9
@@ -300,7 +300,7 @@ Partial Class frmProjektRegieBuchenFrage
     Me.cmdBuchen.Location = New System.Drawing.Point(217, 437)
     Me.cmdBuchen.Name = "cmdBuchen"
     Me.cmdBuchen.Size = New System.Drawing.Size(105, 32)
-    Me.cmdBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+    Me.cmdBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
     Me.cmdBuchen.EvrovanClickOnEnter = False
     Me.cmdBuchen.EvrovanImageKey = Nothing
     Me.cmdBuchen.TabIndex = 10

@@ -30,7 +30,7 @@ Public Class frmProjektRegieBuchenFrage
       CheckDebitoren(value.SonstKey, value.AuftragNr, strFrageString, strBemerkungDebi, blnInFibuGebucht, ExterneBemerkung)
       ' Wenn bereits in die Fibu gebucht
       If blnInFibuGebucht = True Then
-        EvrovanMsgBox.Show("Rechnung wurde bereits von den Debitoren in die Finanzbuchhaltung übernommen und kann deshalb in den Debitoren nicht mehr verändert werden!", EvrovanMsgBoxStyle.OkOnly)
+        EvrovanMsgBox.Show("Rechnung wurde bereits von den Debitoren in die Finanzbuchhaltung übernommen und kann deshalb in den Debitoren nicht mehr verändert werden!", EvrovanMsgBoxStyle.ButtonOKOnly)
         ' Once the invoice has reached the ledger, unchecking and disabling the box keeps it from
         ' being posted to receivables again.
         Me.blnBucheDebitoren.Checked = False
@@ -113,25 +113,25 @@ Public Class frmProjektRegieBuchenFrage
     ' "1.234,50".
     strBetrag = Format(AktVorgang.Endbetrag, "#,##0.00")
 
-    If AktVorgang.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.erVerloren Then
+    If AktVorgang.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.Angebotsabsage Then
 
-    ElseIf AktVorgang.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.Abschlagsrechnung Then
+    ElseIf AktVorgang.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.StatusAbschlagRechnung Then
       Return String.Format(cText, "Abschlagsrechnungsbetrag", strBetrag)
 
-    ElseIf AktVorgang.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.Gutschrift Then
+    ElseIf AktVorgang.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.StatusGutschrift Then
       Return String.Format(cText, "Gutschriftsbetrag", strBetrag)
 
-    ElseIf AktVorgang.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.Schlussrechnung Then
+    ElseIf AktVorgang.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.StatusSchlußRechnung Then
       Return String.Format(cText, "Schlussrechnungsbetrag", strBetrag)
 
-    ElseIf AktVorgang.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.Angebot Or AktVorgang.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.ProjektangebotErstellt Then
+    ElseIf AktVorgang.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.StatusAngebot Or AktVorgang.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.StatusAngebot Then
       Return String.Format(cText, "Angebotsbetrag", strBetrag)
 
-    ElseIf AktVorgang.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.Auftrag Then
+    ElseIf AktVorgang.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.StatusAuftragBestätigung Then
       Return String.Format(cText, "Auftragsbetrag", strBetrag)
 
-    ElseIf AktVorgang.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.ProjektRegieAbgeschlossen Or _
-           AktVorgang.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.Regieauftrag Then
+    ElseIf AktVorgang.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.StatusSchlußRechnung Or _
+           AktVorgang.AuftragStatus = evrovanProjektauftrag.TypAuftragStatus.RegieAuftrag Then
       Return String.Format(cText, "Rechnungsbetrag", strBetrag)
 
     Else
@@ -163,11 +163,11 @@ LProjektverwaltung:
 
       strInfo = "Die " & Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.AB_GetStringFromStatus(Status)
 
-      If Status = evrovanProjektauftrag.TypAuftragStatus.Abschlagsrechnung Then
+      If Status = evrovanProjektauftrag.TypAuftragStatus.StatusAbschlagRechnung Then
         strInfo = ""
-      ElseIf Status = evrovanProjektauftrag.TypAuftragStatus.Angebot Or Status = evrovanProjektauftrag.TypAuftragStatus.ProjektangebotErstellt Then
+      ElseIf Status = evrovanProjektauftrag.TypAuftragStatus.StatusAngebot Or Status = evrovanProjektauftrag.TypAuftragStatus.StatusAngebot Then
         strInfo = "Das Angebot"
-      ElseIf Status = evrovanProjektauftrag.TypAuftragStatus.ProjektRegieAbgeschlossen Or Status = evrovanProjektauftrag.TypAuftragStatus.Regieauftrag Then
+      ElseIf Status = evrovanProjektauftrag.TypAuftragStatus.StatusSchlußRechnung Or Status = evrovanProjektauftrag.TypAuftragStatus.RegieAuftrag Then
         strInfo = "Der Regieauftrag"
       End If
 

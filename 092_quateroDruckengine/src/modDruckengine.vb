@@ -177,7 +177,7 @@ Public Module modDruckengine
             Return Microsoft.VisualBasic.Right(CType(PZCol.Item(Übertrag + 1), String), 1)
         End If
 
-        Return SUB_UBSPrüfzifferBerechnung(CInt(Mid(CType(PZCol.Item(Übertrag + 1), String), CType(Val(CDbl(Strings.Left(S, 1)) + 1), Integer), 1)), Strings.Mid(S, 2, Len(S)), PZCol)
+        Return SUB_UBSPrüfzifferBerechnung(CInt(Mid(CType(PZCol.Item(Übertrag + 1), String), CType(Val(CDbl(Microsoft.VisualBasic.Left(S, 1)) + 1), Integer), 1)), Microsoft.VisualBasic.Mid(S, 2, Len(S)), PZCol)
 
     End Function
     Public Sub SetProgVars(ByVal P As clsProgVars)

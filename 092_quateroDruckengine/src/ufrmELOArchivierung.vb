@@ -46,7 +46,7 @@ Public Class ufrmELOArchivierung
     Public Sub LoadDruckForm(ByVal RechnerName As String, ByVal FormNummer As Integer, ByVal VorlageNr As Integer) Implements IFormGestaltungLoadSave.LoadDruckForm
         Dim objData As DataSet
         Dim intSchacht As Integer = 0
-        Dim cnn As System.Data.Odbc.OdbcConnection
+        Dim cnn As SqlClient.SqlConnection
         cnn = SqlConnect.GetSqlConNeu
         ' Column FormNummer is matched against VorlageNr and FormStatus against FormNummer;
         ' SaveDruckForm uses the same mapping. VonExemplar -1 marks the archive printer row and -2

@@ -10,8 +10,8 @@ Public Class ufrmFormatdatei
         If NameDeckblattDatei.Text <> "" Then
             ' Option Compare Text makes this comparison case-insensitive, so ".lst" also shows the
             ' designer button for the cover sheet.
-            If cmdLLEditDeckblatt.Visible <> (Strings.Right(NameDeckblattDatei.Text, 4) = ".LST") Then
-                cmdLLEditDeckblatt.Visible = (Strings.Right(NameDeckblattDatei.Text, 4) = ".LST")
+            If cmdLLEditDeckblatt.Visible <> (Microsoft.VisualBasic.Right(NameDeckblattDatei.Text, 4) = ".LST") Then
+                cmdLLEditDeckblatt.Visible = (Microsoft.VisualBasic.Right(NameDeckblattDatei.Text, 4) = ".LST")
             End If
         Else
             If cmdLLEditDeckblatt.Visible Then
@@ -192,7 +192,7 @@ Public Class ufrmFormatdatei
 
     Private Sub cmdLLEditDeckblatt_Click(sender As Object, e As EventArgs) Handles cmdLLEditDeckblatt.Click
 
-        If NameDeckblattDatei.Text <> "" AndAlso Strings.Right(NameDeckblattDatei.Text, 4) = ".LST" Then
+        If NameDeckblattDatei.Text <> "" AndAlso Microsoft.VisualBasic.Right(NameDeckblattDatei.Text, 4) = ".LST" Then
             Dim DruckClass As New clsDruckAllgemein(clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Entwurfsansicht, modDruckengine.ProgVars.DatenPfad, modDruckengine.ProgVars.LokalerPfad)
 
             Dim DatenProvider As clsBaseLLDatenProvider = GetDatenProviderFürEntwurf(intFormNummer, intVorlageNr)

@@ -72,7 +72,7 @@ Partial Public Class ufrmMahnungAllgTexte
         Me.AbsenderSichtfenster.EvrovanDataBoundProzentBox = False
         Me.AbsenderSichtfenster.EvrovanFormatEnabled = False
         Me.AbsenderSichtfenster.EvrovanFormatString = "#,##0.00"
-        Me.AbsenderSichtfenster.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.evrovanString
+        Me.AbsenderSichtfenster.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.AbsenderSichtfenster.EvrovanOnFocusCursorOnTextEnd = False
         Me.AbsenderSichtfenster.TabIndex = 4
         '

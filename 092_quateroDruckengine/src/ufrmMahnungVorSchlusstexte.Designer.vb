@@ -100,7 +100,7 @@ Partial Class ufrmMahnungVorSchlusstexte
         Me.Überschrift.EvrovanDataBoundProzentBox = False
         Me.Überschrift.EvrovanFormatEnabled = False
         Me.Überschrift.EvrovanFormatString = "#,##0.00"
-        Me.Überschrift.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.Überschrift.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Überschrift.EvrovanOnFocusCursorOnTextEnd = False
         Me.Überschrift.TabIndex = 9
         '

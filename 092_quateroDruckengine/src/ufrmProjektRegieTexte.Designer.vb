@@ -85,7 +85,7 @@ Partial Class ufrmProjektRegieTexte
         Me.AbsenderSichtfenster.EvrovanDataBoundProzentBox = False
         Me.AbsenderSichtfenster.EvrovanFormatEnabled = False
         Me.AbsenderSichtfenster.EvrovanFormatString = "#,##0.00"
-        Me.AbsenderSichtfenster.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValutaMitKommawerten
+        Me.AbsenderSichtfenster.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.AbsenderSichtfenster.EvrovanOnFocusCursorOnTextEnd = False
         Me.AbsenderSichtfenster.EvrovanOnFocusTextSelected = False
         Me.AbsenderSichtfenster.EvrovanProzentAusgabeAktivieren = False
@@ -121,7 +121,7 @@ Partial Class ufrmProjektRegieTexte
         Me.GewerkText.EvrovanDataBoundProzentBox = False
         Me.GewerkText.EvrovanFormatEnabled = False
         Me.GewerkText.EvrovanFormatString = "#,##0.00"
-        Me.GewerkText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValutaMitKommawerten
+        Me.GewerkText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.GewerkText.EvrovanOnFocusCursorOnTextEnd = False
         Me.GewerkText.EvrovanOnFocusTextSelected = False
         Me.GewerkText.EvrovanProzentAusgabeAktivieren = False
@@ -137,7 +137,7 @@ Partial Class ufrmProjektRegieTexte
         Me.AngebotNrText.EvrovanDataBoundProzentBox = False
         Me.AngebotNrText.EvrovanFormatEnabled = False
         Me.AngebotNrText.EvrovanFormatString = "#,##0.00"
-        Me.AngebotNrText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValutaMitKommawerten
+        Me.AngebotNrText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.AngebotNrText.EvrovanOnFocusCursorOnTextEnd = False
         Me.AngebotNrText.EvrovanOnFocusTextSelected = False
         Me.AngebotNrText.EvrovanProzentAusgabeAktivieren = False
@@ -153,7 +153,7 @@ Partial Class ufrmProjektRegieTexte
         Me.KundenNrText.EvrovanDataBoundProzentBox = False
         Me.KundenNrText.EvrovanFormatEnabled = False
         Me.KundenNrText.EvrovanFormatString = "#,##0.00"
-        Me.KundenNrText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValutaMitKommawerten
+        Me.KundenNrText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.KundenNrText.EvrovanOnFocusCursorOnTextEnd = False
         Me.KundenNrText.EvrovanOnFocusTextSelected = False
         Me.KundenNrText.EvrovanProzentAusgabeAktivieren = False
@@ -169,7 +169,7 @@ Partial Class ufrmProjektRegieTexte
         Me.ProjektNrText.EvrovanDataBoundProzentBox = False
         Me.ProjektNrText.EvrovanFormatEnabled = False
         Me.ProjektNrText.EvrovanFormatString = "#,##0.00"
-        Me.ProjektNrText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValutaMitKommawerten
+        Me.ProjektNrText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.ProjektNrText.EvrovanOnFocusCursorOnTextEnd = False
         Me.ProjektNrText.EvrovanOnFocusTextSelected = False
         Me.ProjektNrText.EvrovanProzentAusgabeAktivieren = False
@@ -185,7 +185,7 @@ Partial Class ufrmProjektRegieTexte
         Me.DatumText.EvrovanDataBoundProzentBox = False
         Me.DatumText.EvrovanFormatEnabled = False
         Me.DatumText.EvrovanFormatString = "#,##0.00"
-        Me.DatumText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValutaMitKommawerten
+        Me.DatumText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.DatumText.EvrovanOnFocusCursorOnTextEnd = False
         Me.DatumText.EvrovanOnFocusTextSelected = False
         Me.DatumText.EvrovanProzentAusgabeAktivieren = False
@@ -201,7 +201,7 @@ Partial Class ufrmProjektRegieTexte
         Me.SachbearbeiterText.EvrovanDataBoundProzentBox = False
         Me.SachbearbeiterText.EvrovanFormatEnabled = False
         Me.SachbearbeiterText.EvrovanFormatString = "#,##0.00"
-        Me.SachbearbeiterText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValutaMitKommawerten
+        Me.SachbearbeiterText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.SachbearbeiterText.EvrovanOnFocusCursorOnTextEnd = False
         Me.SachbearbeiterText.EvrovanOnFocusTextSelected = False
         Me.SachbearbeiterText.EvrovanProzentAusgabeAktivieren = False
@@ -218,7 +218,7 @@ Partial Class ufrmProjektRegieTexte
         Me.DatumAnzeige.EvrovanDataBoundProzentBox = False
         Me.DatumAnzeige.EvrovanFormatEnabled = False
         Me.DatumAnzeige.EvrovanFormatString = "#,##0.00"
-        Me.DatumAnzeige.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValutaMitKommawerten
+        Me.DatumAnzeige.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.DatumAnzeige.EvrovanOnFocusCursorOnTextEnd = False
         Me.DatumAnzeige.EvrovanOnFocusTextSelected = False
         Me.DatumAnzeige.EvrovanProzentAusgabeAktivieren = False
@@ -235,7 +235,7 @@ Partial Class ufrmProjektRegieTexte
         Me.EvrovanTextBox2.EvrovanDataBoundProzentBox = False
         Me.EvrovanTextBox2.EvrovanFormatEnabled = False
         Me.EvrovanTextBox2.EvrovanFormatString = "#,##0.00"
-        Me.EvrovanTextBox2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValutaMitKommawerten
+        Me.EvrovanTextBox2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.EvrovanTextBox2.EvrovanOnFocusCursorOnTextEnd = False
         Me.EvrovanTextBox2.EvrovanOnFocusTextSelected = False
         Me.EvrovanTextBox2.EvrovanProzentAusgabeAktivieren = False
@@ -253,7 +253,7 @@ Partial Class ufrmProjektRegieTexte
         Me.EvrovanTextBox3.EvrovanDataBoundProzentBox = False
         Me.EvrovanTextBox3.EvrovanFormatEnabled = False
         Me.EvrovanTextBox3.EvrovanFormatString = "#,##0.00"
-        Me.EvrovanTextBox3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValutaMitKommawerten
+        Me.EvrovanTextBox3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.EvrovanTextBox3.EvrovanOnFocusCursorOnTextEnd = False
         Me.EvrovanTextBox3.EvrovanOnFocusTextSelected = False
         Me.EvrovanTextBox3.EvrovanProzentAusgabeAktivieren = False
@@ -271,7 +271,7 @@ Partial Class ufrmProjektRegieTexte
         Me.EvrovanTextBox4.EvrovanDataBoundProzentBox = False
         Me.EvrovanTextBox4.EvrovanFormatEnabled = False
         Me.EvrovanTextBox4.EvrovanFormatString = "#,##0.00"
-        Me.EvrovanTextBox4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValutaMitKommawerten
+        Me.EvrovanTextBox4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.EvrovanTextBox4.EvrovanOnFocusCursorOnTextEnd = False
         Me.EvrovanTextBox4.EvrovanOnFocusTextSelected = False
         Me.EvrovanTextBox4.EvrovanProzentAusgabeAktivieren = False
@@ -289,7 +289,7 @@ Partial Class ufrmProjektRegieTexte
         Me.EvrovanTextBox5.EvrovanDataBoundProzentBox = False
         Me.EvrovanTextBox5.EvrovanFormatEnabled = False
         Me.EvrovanTextBox5.EvrovanFormatString = "#,##0.00"
-        Me.EvrovanTextBox5.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValutaMitKommawerten
+        Me.EvrovanTextBox5.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.EvrovanTextBox5.EvrovanOnFocusCursorOnTextEnd = False
         Me.EvrovanTextBox5.EvrovanOnFocusTextSelected = False
         Me.EvrovanTextBox5.EvrovanProzentAusgabeAktivieren = False
@@ -307,7 +307,7 @@ Partial Class ufrmProjektRegieTexte
         Me.EvrovanTextBox6.EvrovanDataBoundProzentBox = False
         Me.EvrovanTextBox6.EvrovanFormatEnabled = False
         Me.EvrovanTextBox6.EvrovanFormatString = "#,##0.00"
-        Me.EvrovanTextBox6.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValutaMitKommawerten
+        Me.EvrovanTextBox6.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.EvrovanTextBox6.EvrovanOnFocusCursorOnTextEnd = False
         Me.EvrovanTextBox6.EvrovanOnFocusTextSelected = False
         Me.EvrovanTextBox6.EvrovanProzentAusgabeAktivieren = False
@@ -381,7 +381,7 @@ Partial Class ufrmProjektRegieTexte
         Me.EvrovanButton1.Location = New System.Drawing.Point(145, 17)
         Me.EvrovanButton1.Name = "EvrovanButton1"
         Me.EvrovanButton1.Size = New System.Drawing.Size(26, 24)
-        Me.EvrovanButton1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.EvrovanButton1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.EvrovanButton1.EvrovanClickOnEnter = False
         Me.EvrovanButton1.EvrovanImageKey = "Eigenschaften"
         Me.EvrovanButton1.TabIndex = 12
@@ -480,7 +480,7 @@ Partial Class ufrmProjektRegieTexte
         Me.EndBetragText.EvrovanDataBoundProzentBox = False
         Me.EndBetragText.EvrovanFormatEnabled = False
         Me.EndBetragText.EvrovanFormatString = "#,##0.00"
-        Me.EndBetragText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValutaMitKommawerten
+        Me.EndBetragText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.EndBetragText.EvrovanOnFocusCursorOnTextEnd = False
         Me.EndBetragText.EvrovanOnFocusTextSelected = False
         Me.EndBetragText.EvrovanProzentAusgabeAktivieren = False
@@ -496,7 +496,7 @@ Partial Class ufrmProjektRegieTexte
         Me.MWSTText.EvrovanDataBoundProzentBox = False
         Me.MWSTText.EvrovanFormatEnabled = False
         Me.MWSTText.EvrovanFormatString = "#,##0.00"
-        Me.MWSTText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValutaMitKommawerten
+        Me.MWSTText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.MWSTText.EvrovanOnFocusCursorOnTextEnd = False
         Me.MWSTText.EvrovanOnFocusTextSelected = False
         Me.MWSTText.EvrovanProzentAusgabeAktivieren = False
@@ -512,7 +512,7 @@ Partial Class ufrmProjektRegieTexte
         Me.NettoBetragText.EvrovanDataBoundProzentBox = False
         Me.NettoBetragText.EvrovanFormatEnabled = False
         Me.NettoBetragText.EvrovanFormatString = "#,##0.00"
-        Me.NettoBetragText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValutaMitKommawerten
+        Me.NettoBetragText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.NettoBetragText.EvrovanOnFocusCursorOnTextEnd = False
         Me.NettoBetragText.EvrovanOnFocusTextSelected = False
         Me.NettoBetragText.EvrovanProzentAusgabeAktivieren = False

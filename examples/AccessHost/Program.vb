@@ -31,6 +31,10 @@ Module Program
                 m.Invoke(klasse, m.GetParameters.Select(Function(p) If(p.ParameterType Is GetType(String), CObj(verbindung), If(p.IsOptional, p.DefaultValue, access))).ToArray)
             End If
         Next
+        ' In the front end the base (Quatero.Basis.App) already holds the Access application, which
+        ' the first part's Init handed to it; classes without an init of their own rely on that.
+        Dim basis As Type = Type.GetType("Quatero.Basis.App, Quatero.Basis")
+        If basis IsNot Nothing AndAlso basis.GetProperty("AccessApplication").GetValue(Nothing) Is Nothing Then basis.GetProperty("AccessApplication").SetValue(Nothing, access)
         Dim ergebnis As Object = CallByName(klasse, args(2), CallType.Method, args.Skip(3).Cast(Of Object).ToArray)
         If ergebnis IsNot Nothing Then Console.WriteLine(ergebnis)
         ' Access keeps running while the part's forms are open (on this thread or the parts' own); so does the host.

@@ -15,6 +15,10 @@ Public Class InteropStart
     Public Sub ArtikelChanged(Artikelident As Long)
     End Sub
 
+    ''' <summary>Would open the order book at this order process.</summary>
+    Public Sub OpenBestellbuchViaVorgangNr(VorgangNr As Long)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
     End Sub
 End Class

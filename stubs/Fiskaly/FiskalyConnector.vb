@@ -4,7 +4,7 @@
 ' export writes its "NOTFOUND" TSE rows and logs the TAR download as not started. Compiled into
 ' 075_BelletraPOS (BelletraPOS.vbproj links this file); only the members the callers use.
 Namespace FiskalyConnector
-    Public MustInherit Class FiskalyClient
+    Partial Public MustInherit Class FiskalyClient
         Public Enum ActionType
             active
             finished
@@ -66,7 +66,7 @@ Namespace FiskalyConnector
     End Class
 
     Namespace Datenklassen
-        Public Class FiskalyTss
+        Partial Public Class FiskalyTss
             Public Property Id As String
             Public Property Certificate As String
             Public Property CertificateSerial As String
@@ -77,7 +77,7 @@ Namespace FiskalyConnector
             Public Property TransactionDataEncoding As String
         End Class
 
-        Public Class FiskalyTransaction
+        Partial Public Class FiskalyTransaction
         End Class
 
         Public Class FiskalyExport

@@ -39,6 +39,11 @@ Public Class KassenSichV
         Return FiskalyConnector.FiskalyClient.getFiskalyClient(Basis.Variables.GlobalVar.Fiskaly_TssVersion)
     End Function
 
+    ''' <summary>The TSE client of the given TSS version.</summary>
+    Public Shared Function getClient(Version As Basis.GlobaleVariablen.TssVersionType) As FiskalyConnector.FiskalyClient
+        Return FiskalyConnector.FiskalyClient.getFiskalyClient(Version)
+    End Function
+
     ''' <summary>Notes a receipt that could not be signed (no service): a Kasse_TSE_Daten row with the signature OFFLINE.</summary>
     Public Shared Function CreateNotInternetEntry(KassenNr As Integer, BelegNr As Integer, TransaktionsGUID As String, Datum As Date) As Boolean
         Try

@@ -1,10 +1,20 @@
 ' STAND-IN (part of the List & Label stand-in): the project object model that the print engine
-' (092) walks to add a line to a project's first table, and a preview control built into a
-' designer container. Called members only. The stand-in's project files are the plain text files
+' (092) walks to add a line to a project's first table, a preview control built into a designer
+' container, and designer functions created with their parameters. Called members only. The stand-in's project files are the plain text files
 ' it writes and hold no layout objects: Open finds none, Save leaves the file as it is.
 Imports System.ComponentModel
 
 Namespace Global.combit.ListLabel25
+
+    Partial Public Class DesignerFunction
+        ''' <summary>A new function has its four parameter descriptions, to be filled by the caller.</summary>
+        Public Sub New()
+            Parameter1 = New DesignerFunctionParameter("")
+            Parameter2 = New DesignerFunctionParameter("")
+            Parameter3 = New DesignerFunctionParameter("")
+            Parameter4 = New DesignerFunctionParameter("")
+        End Sub
+    End Class
 
     Partial Public Class ListLabelPreviewControl
         Public Sub New()

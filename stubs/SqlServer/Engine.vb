@@ -391,7 +391,8 @@ Public Class Engine
         If c.ComputedColumnExpression IsNot Nothing Then Return sb.Append(" AS (" & R(c.ComputedColumnExpression) & ")").ToString()
         If identity Then Return sb.Append(" INTEGER PRIMARY KEY AUTOINCREMENT").ToString()
         Dim t = TypeText(c.DataType)
-        sb.Append(" " & Regex.Replace(t, "\(max\)", "", RegexOptions.IgnoreCase))
+        ' In lower case, so that a T-SQL TEXT column is not taken for SQLite's untyped TEXT when read.
+        sb.Append(" " & Regex.Replace(t, "\(max\)", "", RegexOptions.IgnoreCase).ToLowerInvariant())
         If Functions.KindOf(t) = Kind.NVarChar OrElse Functions.KindOf(t) = Kind.NVarCharMax Then sb.Append(" COLLATE NOCASE")
         For Each k In c.Constraints
             If TypeOf k Is NullableConstraintDefinition Then sb.Append(If(DirectCast(k, NullableConstraintDefinition).Nullable, " NULL", " NOT NULL"))
@@ -663,12 +664,15 @@ Public Class Engine
                 Return Q(n)
             Case TypeOf g Is QuerySpecification
                 Dim top = DirectCast(g, QuerySpecification).TopRowFilter
-                Return RT(g.FirstTokenIndex, top.FirstTokenIndex - 1) & RT(top.LastTokenIndex + 1, g.LastTokenIndex) & " LIMIT " & R(top.Expression)
+                Dim sql = RT(g.FirstTokenIndex, top.FirstTokenIndex - 1) & RT(top.LastTokenIndex + 1, g.LastTokenIndex) & " LIMIT " & R(top.Expression)
+                ' SQLite takes no LIMIT within a compound SELECT: a member of a UNION gets it in a subquery.
+                Return If(InCompound(g), "SELECT * FROM (" & sql & ")", sql)
             Case TypeOf g Is FunctionCall
                 Dim f = DirectCast(g, FunctionCall), name = f.FunctionName.Value
                 Dim ps = f.Parameters.Select(Function(p) R(p)).ToList()
                 If DateParts.Contains(name) AndAlso ps.Count > 0 Then ps(0) = "'" & ps(0).Trim("["c, "]"c) & "'"
                 If Renamed.ContainsKey(name) Then name = Renamed(name)
+                If name.Equals("IDENT_CURRENT", StringComparison.OrdinalIgnoreCase) Then Return "(SELECT seq FROM sqlite_sequence WHERE name = " & ps(0) & " COLLATE NOCASE)"
                 Return name & "(" & If(f.UniqueRowFilter = UniqueRowFilter.Distinct, "DISTINCT ", "") & String.Join(", ", ps) & ")" & If(f.OverClause Is Nothing, "", " " & R(f.OverClause))
             Case TypeOf g Is LeftFunctionCall : Return "TSQL_LEFT(" & String.Join(", ", DirectCast(g, LeftFunctionCall).Parameters.Select(Function(p) R(p))) & ")"
             Case TypeOf g Is RightFunctionCall : Return "TSQL_RIGHT(" & String.Join(", ", DirectCast(g, RightFunctionCall).Parameters.Select(Function(p) R(p))) & ")"
@@ -702,6 +706,15 @@ Public Class Engine
                 Dim s = DirectCast(g, SelectScalarExpression)
                 Return R(s.Expression) & " AS " & If(s.ColumnName Is Nothing, "[__noname]", Q(s.ColumnName.Value))
         End Select
+    End Function
+
+    Private Function InCompound(g As TSqlFragment) As Boolean
+        Dim Wort = Function(i As Integer, schritt As Integer)
+                       While i >= 0 AndAlso i < Tokens.Count AndAlso {TSqlTokenType.WhiteSpace, TSqlTokenType.SingleLineComment, TSqlTokenType.MultilineComment}.Contains(Tokens(i).TokenType) : i += schritt : End While
+                       Return If(i >= 0 AndAlso i < Tokens.Count, Tokens(i).TokenType, TSqlTokenType.None)
+                   End Function
+        Dim Verbinder = {TSqlTokenType.Union, TSqlTokenType.All, TSqlTokenType.Except, TSqlTokenType.Intersect}
+        Return Verbinder.Contains(Wort(g.FirstTokenIndex - 1, -1)) OrElse Verbinder.Contains(Wort(g.LastTokenIndex + 1, 1))
     End Function
 
     Private Function ConvertSql(t As DataTypeReference, p As ScalarExpression, style As ScalarExpression, isTry As Boolean) As String

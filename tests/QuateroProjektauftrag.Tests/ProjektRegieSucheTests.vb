@@ -1,0 +1,52 @@
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Basis.Vorgaben
+Imports Quatero.Projektauftrag
+Imports Xunit
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' The order search as the Access front end starts it (evrovanProjektRegieSuche.SucheStarten),
+''' against the SQL Server stand-in with orders the test puts in: a search term that is an order's
+''' number takes that order at once.
+''' </summary>
+Public Class ProjektRegieSucheTests
+    Implements IClassFixture(Of ServerFixture)
+
+    Public Sub New(server As ServerFixture)
+        Quatero.Basis.App.IsTest = True   ' the user comes from the program, not from an Access host
+    End Sub
+
+    <Fact>
+    Public Sub TheSearchFindsAnOrderByItsNumber()
+        SqlConnect.RunSql("INSERT INTO Auftrag (AuftragNr) VALUES ('P-20')")
+        Dim Suche As New evrovanProjektRegieSuche
+        Assert.True(Suche.SucheStarten("p-20", True, False))
+        Assert.Equal({"P", "P-20"}, {Suche.GewählterVorgang_Art, Suche.GewählterVorgang_AuftragNr})
+    End Sub
+
+    <Fact>
+    Public Sub TheSearchOfBothKindsFindsASmallOrderByItsNumber()
+        SqlConnect.RunSql("INSERT INTO KleinteilKopf (Nummer) VALUES ('R-20')")
+        Dim Suche As New evrovanProjektRegieSuche
+        Assert.True(Suche.SucheStarten("R-20", True, True))
+        Assert.Equal({"R", "R-20"}, {Suche.GewählterVorgang_Art, Suche.GewählterVorgang_AuftragNr})
+    End Sub
+
+    <Fact>
+    Public Sub ASearchFieldTakenOutIsLeftOutOfThePlainSearch()
+        Using Suche As New frmProjektauftragSuchen, Felder As New frmSuchfelderFestlegen
+            Dim timer As New Timer With {.Interval = 50}
+            AddHandler timer.Tick, Sub()
+                                       timer.Stop()
+                                       Dim Liste = Felder.Controls.OfType(Of CheckedListBox)().Last()
+                                       Liste.SetItemChecked(Liste.Items.IndexOf("Suchname"), False)
+                                       Felder.AcceptButton.PerformClick()
+                                   End Sub
+            timer.Start()
+            Felder.ShowDialog(Suche)
+        End Using
+        ' Bit 1 (Suchname) goes; the other address fields of the default 1937 stay.
+        Assert.Equal(1936, VorgabeInt.GetVorgabewert("AUFTR_AdrSuchfelder_1", 1937))
+    End Sub
+End Class
