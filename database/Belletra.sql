@@ -1842,3 +1842,399 @@ BEGIN
       AND (@ISBNVon = '%' OR ISNULL(a.ISBN, '') >= @ISBNVon) AND (@ISBNBis = '%' OR LEFT(ISNULL(a.ISBN, ''), LEN(@ISBNBis)) <= @ISBNBis)
 END
 GO
+-- Zeiterfassung_Statistik (AdrDetailsPersonalZeiten.StatistikRechnen in 020): the hours (Menge) an employee booked
+-- (by BuchungsDatum; @IN_Art 0 = every kind) in the week (from Monday), month and year of @IN_StartDatum and in the
+-- ones before, and the average per week, month and year with bookings.
+CREATE PROCEDURE Zeiterfassung_Statistik @IN_AdrNummer INT, @IN_AdrGruppe INT, @IN_Art INT, @IN_StartDatum DATETIME,
+    @Out_AktWoche DECIMAL(18,2) OUTPUT, @Out_AktMonat DECIMAL(18,2) OUTPUT, @Out_AktJahr DECIMAL(18,2) OUTPUT,
+    @Out_VorWoche DECIMAL(18,2) OUTPUT, @Out_VorMonat DECIMAL(18,2) OUTPUT, @Out_VorJahr DECIMAL(18,2) OUTPUT,
+    @Out_DurchWoche DECIMAL(18,2) OUTPUT, @Out_DurchMonat DECIMAL(18,2) OUTPUT, @Out_DurchJahr DECIMAL(18,2) OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Woche DATETIME, @Monat DATETIME, @Jahr DATETIME
+    SET @Woche = DATEADD(day, DATEDIFF(day, '19000101', @IN_StartDatum) / 7 * 7, '19000101')
+    SET @Monat = DATEADD(month, DATEDIFF(month, '19000101', @IN_StartDatum), '19000101')
+    SET @Jahr = DATEADD(year, DATEDIFF(year, '19000101', @IN_StartDatum), '19000101')
+    SELECT @Out_AktWoche = ISNULL(SUM(CASE WHEN BuchungsDatum >= @Woche AND BuchungsDatum < DATEADD(day, 7, @Woche) THEN Menge ELSE 0 END), 0),
+        @Out_AktMonat = ISNULL(SUM(CASE WHEN BuchungsDatum >= @Monat AND BuchungsDatum < DATEADD(month, 1, @Monat) THEN Menge ELSE 0 END), 0),
+        @Out_AktJahr = ISNULL(SUM(CASE WHEN BuchungsDatum >= @Jahr AND BuchungsDatum < DATEADD(year, 1, @Jahr) THEN Menge ELSE 0 END), 0),
+        @Out_VorWoche = ISNULL(SUM(CASE WHEN BuchungsDatum >= DATEADD(day, -7, @Woche) AND BuchungsDatum < @Woche THEN Menge ELSE 0 END), 0),
+        @Out_VorMonat = ISNULL(SUM(CASE WHEN BuchungsDatum >= DATEADD(month, -1, @Monat) AND BuchungsDatum < @Monat THEN Menge ELSE 0 END), 0),
+        @Out_VorJahr = ISNULL(SUM(CASE WHEN BuchungsDatum >= DATEADD(year, -1, @Jahr) AND BuchungsDatum < @Jahr THEN Menge ELSE 0 END), 0),
+        @Out_DurchWoche = ISNULL(SUM(Menge) / COUNT(DISTINCT DATEDIFF(day, '19000101', BuchungsDatum) / 7), 0),
+        @Out_DurchMonat = ISNULL(SUM(Menge) / COUNT(DISTINCT DATEDIFF(month, '19000101', BuchungsDatum)), 0),
+        @Out_DurchJahr = ISNULL(SUM(Menge) / COUNT(DISTINCT YEAR(BuchungsDatum)), 0)
+    FROM Adressen_Personal_Zeiten
+    WHERE AdrNummer = @IN_AdrNummer AND AdrGruppe = @IN_AdrGruppe AND (@IN_Art = 0 OR Art = @IN_Art)
+END
+GO
+
+-- Tables behind the typed DataSets of the settings (010_BelletraProgrammeinstellungen; DataSets in
+-- 056_BelletraExport/src/Basis). Columns and types from the settings pages that read and write them.
+-- Artikel_ELS_Filialen (typed DataSet tblArtikel_ELS_Filialen, the branches that take part in the ELS exchange, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.Artikel_ELS_Filialen') IS NULL
+CREATE TABLE [dbo].[Artikel_ELS_Filialen] (
+    [AdrGruppe] INT NOT NULL,
+    [AdrNummer] INT NOT NULL,
+    [ELS_FileName] NVARCHAR(255) NOT NULL,
+    [Bestell_FileName] NVARCHAR(255) NULL,
+    [NeueAdrGruppe1Übermitteln] BIT NULL,
+    [NeueAdrGruppe3Übermitteln] BIT NULL,
+    [NeueAdrGruppe4Übermitteln] BIT NULL,
+    PRIMARY KEY ([AdrGruppe], [AdrNummer], [ELS_FileName])
+);
+GO
+-- Adressen_BestSicherheitsabfrage (typed DataSet tblAdressen_BestSicherheitsabfrage, suppliers whose orders are confirmed before they go out, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.Adressen_BestSicherheitsabfrage') IS NULL
+CREATE TABLE [dbo].[Adressen_BestSicherheitsabfrage] (
+    [ID] INT NOT NULL,
+    [AdressID] INT NULL,
+    [BezVorgabeBestExport] NVARCHAR(255) NULL,
+    PRIMARY KEY ([ID])
+);
+GO
+-- VorgabewerteBestellExport (typed DataSet tblVorgabewerteBestellExport, the order export profiles, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.VorgabewerteBestellExport') IS NULL
+CREATE TABLE [dbo].[VorgabewerteBestellExport] (
+    [ZielFormat] NVARCHAR(255) NOT NULL,
+    [FormatAktiv] BIT NULL,
+    [BestellDatei] NVARCHAR(255) NULL,
+    [Dateifilter] NVARCHAR(255) NULL,
+    [Übermittlung] NVARCHAR(255) NULL,
+    [Station] NVARCHAR(255) NULL,
+    [TelefonNr] NVARCHAR(255) NULL,
+    [BenutzerKennung] NVARCHAR(255) NULL,
+    [Passwort] NVARCHAR(255) NULL,
+    [MailboxPasswort] NVARCHAR(255) NULL,
+    [VN_Eigen] NVARCHAR(255) NULL,
+    [VN_Empfänger] NVARCHAR(255) NULL,
+    [VN_Empf_VerlagBest] NVARCHAR(255) NULL,
+    [EtikettenDrucken] BIT NULL,
+    [EtikettenFuerReservierteArtikel] BIT NULL,
+    PRIMARY KEY ([ZielFormat])
+);
+GO
+-- Auftrag_Formular_Vorlagen (typed DataSet tblAuftrag_Formular_Vorlagen, the print templates of each form, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.Auftrag_Formular_Vorlagen') IS NULL
+CREATE TABLE [dbo].[Auftrag_Formular_Vorlagen] (
+    [FormularNr] INT NOT NULL,
+    [FormularText] NVARCHAR(255) NOT NULL,
+    PRIMARY KEY ([FormularNr], [FormularText])
+);
+GO
+-- Brief Anreden (typed DataSet tblBriefanreden, the letter salutations, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.Brief Anreden') IS NULL
+CREATE TABLE [dbo].[Brief Anreden] (
+    [AnredeID] INT NOT NULL,
+    [Anrede] NVARCHAR(255) NULL,
+    PRIMARY KEY ([AnredeID])
+);
+GO
+-- Artikel_Buchungsbemerkungen (typed DataSet tbl_Artikel_Buchungsbemerkungen, the reasons for stock bookings, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.Artikel_Buchungsbemerkungen') IS NULL
+CREATE TABLE [dbo].[Artikel_Buchungsbemerkungen] (
+    [Buchungsgrund] NVARCHAR(255) NOT NULL,
+    PRIMARY KEY ([Buchungsgrund])
+);
+GO
+-- Artikel_ELS_Verzeichnisse (typed DataSet tblArtikel_ELS_Verzeichnisse, the folders the ELS import reads, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.Artikel_ELS_Verzeichnisse') IS NULL
+CREATE TABLE [dbo].[Artikel_ELS_Verzeichnisse] (
+    [Pfad] NVARCHAR(255) NOT NULL,
+    [Filter] NVARCHAR(255) NOT NULL,
+    [ELSTyp] INT NULL,
+    [BeiStdELSVerarbeitungIgnorieren] BIT NULL,
+    [NachRefNrGruppieren] BIT NULL,
+    [NichtZusammenfassen] BIT NULL,
+    PRIMARY KEY ([Pfad], [Filter])
+);
+GO
+-- Artikel_ELS_Umbestellung (typed DataSet tblArtikel_ELS_Umbestellung, supplier redirections of the ELS orders, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.Artikel_ELS_Umbestellung') IS NULL
+CREATE TABLE [dbo].[Artikel_ELS_Umbestellung] (
+    [VonLieferant] INT NOT NULL,
+    [NachLieferant] INT NOT NULL,
+    [InBestellStapel] TINYINT NULL,
+    PRIMARY KEY ([VonLieferant], [NachLieferant])
+);
+GO
+-- Artikel_Externe_Biblio (typed DataSet tblArtikel_Externe_Biblio, the order of the external bibliographies, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.Artikel_Externe_Biblio') IS NULL
+CREATE TABLE [dbo].[Artikel_Externe_Biblio] (
+    [ProgID] NVARCHAR(255) NOT NULL,
+    [BiblioTyp] INT NOT NULL,
+    [BiblioSortID] INT NOT NULL,
+    [SortID] INT NULL,
+    PRIMARY KEY ([ProgID], [BiblioTyp], [BiblioSortID])
+);
+GO
+-- Artikel_ReservierungBemerkung (typed DataSet tblArtikelReservierungBemerkung, the remarks offered for reservations, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.Artikel_ReservierungBemerkung') IS NULL
+CREATE TABLE [dbo].[Artikel_ReservierungBemerkung] (
+    [Text] NVARCHAR(255) NOT NULL,
+    PRIMARY KEY ([Text])
+);
+GO
+-- VorgabewerteImport (typed DataSet tblVorgabewerteImport, the article import profiles, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.VorgabewerteImport') IS NULL
+CREATE TABLE [dbo].[VorgabewerteImport] (
+    [Key] INT NOT NULL,
+    [Bezeichnung] NVARCHAR(255) NULL,
+    [AufrufFunktionNr] INT NULL,
+    [ImportDatei] NVARCHAR(255) NULL,
+    [Lieferant] INT NULL,
+    [Warengruppe] NVARCHAR(255) NULL,
+    [VKImportProzZuschlag] FLOAT NULL,
+    [ZuschlagAufMWSTArt] TINYINT NULL,
+    PRIMARY KEY ([Key])
+);
+GO
+-- Länderbezeichnungen (typed DataSet tblLänderbezeichnungen, the country names, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.Länderbezeichnungen') IS NULL
+CREATE TABLE [dbo].[Länderbezeichnungen] (
+    [LKZ] NVARCHAR(255) NOT NULL,
+    [Bezeichnung] NVARCHAR(255) NULL,
+    PRIMARY KEY ([LKZ])
+);
+GO
+-- Artikel_WareneingangWizzard (typed DataSet tblArtikelWareneingangWizzard, the steps of the goods-receipt routing slip, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.Artikel_WareneingangWizzard') IS NULL
+CREATE TABLE [dbo].[Artikel_WareneingangWizzard] (
+    [SortID] INT NOT NULL,
+    [AktionsTyp] INT NOT NULL,
+    [Beschreibung] NVARCHAR(255) NULL,
+    PRIMARY KEY ([SortID], [AktionsTyp])
+);
+GO
+-- System_Dialog_Antworten (typed DataSet tblSystem_Dialog_Antworten, the messages a user chose not to see again, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.System_Dialog_Antworten') IS NULL
+CREATE TABLE [dbo].[System_Dialog_Antworten] (
+    [ID] INT NOT NULL,
+    [MeldungNichtMehrZeigen] BIT NULL,
+    [DefaultAuswahl] INT NULL,
+    [ParentForm] NVARCHAR(255) NULL,
+    [FormTag] NVARCHAR(255) NULL,
+    [Meldungstext] NVARCHAR(MAX) NULL,
+    [JaText] NVARCHAR(255) NULL,
+    [NeinText] NVARCHAR(255) NULL,
+    PRIMARY KEY ([ID])
+);
+GO
+-- Umrechnungskurse_SQL (typed DataSet tblUmrechnungskurse, the exchange rates, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.Umrechnungskurse_SQL') IS NULL
+CREATE TABLE [dbo].[Umrechnungskurse_SQL] (
+    [ID] INT NOT NULL,
+    [WKZ] NVARCHAR(255) NULL,
+    [FaktorNachEuro] FLOAT NULL,
+    [LetztePflege] DATETIME NULL,
+    PRIMARY KEY ([ID])
+);
+GO
+-- Vorgabe_Design (typed DataSet tblVorgabe_Design, the program designs, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.Vorgabe_Design') IS NULL
+CREATE TABLE [dbo].[Vorgabe_Design] (
+    [ID] INT NOT NULL,
+    [Name] NVARCHAR(255) NULL,
+    [Standard] BIT NULL,
+    [Schriftart] NVARCHAR(255) NULL,
+    [Fett] BIT NULL,
+    [Kursiv] BIT NULL,
+    [Unterstrichen] BIT NULL,
+    [Schriftfarbe] INT NULL,
+    [Hintergrund] INT NULL,
+    [HintergrundLabel] INT NULL,
+    [ButtonfarbeVon] INT NULL,
+    [ButtonfarbeBis] INT NULL,
+    [ButtonAuswahlVon] INT NULL,
+    [ButtonAuswahlBis] INT NULL,
+    [ButtonRahmen] INT NULL,
+    [ButtonFocus] INT NULL,
+    [ButtonSchrift] INT NULL,
+    PRIMARY KEY ([ID])
+);
+GO
+-- Adressen_Kundenreservierung_Verarbeitungshinweis (typed DataSet tblAdressen_Kundenreservierung_Verarbeitungshinweis, the handling notes for customer reservations, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.Adressen_Kundenreservierung_Verarbeitungshinweis') IS NULL
+CREATE TABLE [dbo].[Adressen_Kundenreservierung_Verarbeitungshinweis] (
+    [ID] INT NOT NULL,
+    [Text] NVARCHAR(255) NULL,
+    PRIMARY KEY ([ID])
+);
+GO
+-- AdressenSerienbriefe (typed DataSet tblAdressenSerienbriefe, the form letters, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.AdressenSerienbriefe') IS NULL
+CREATE TABLE [dbo].[AdressenSerienbriefe] (
+    [SerienbriefID] INT NOT NULL,
+    [Bezeichnung] NVARCHAR(255) NULL,
+    [WordVorlage] NVARCHAR(255) NULL,
+    PRIMARY KEY ([SerienbriefID])
+);
+GO
+-- SpruchDesTages (typed DataSet tbl_SpruchDesTages, the sayings of the day, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.SpruchDesTages') IS NULL
+CREATE TABLE [dbo].[SpruchDesTages] (
+    [ID] INT NOT NULL,
+    [Spruch] NVARCHAR(255) NULL,
+    PRIMARY KEY ([ID])
+);
+GO
+-- Artikel_StaffelRabatte_Global (typed DataSet tblArtikel_Staffelrabatte_Global, the global quantity discounts, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.Artikel_StaffelRabatte_Global') IS NULL
+CREATE TABLE [dbo].[Artikel_StaffelRabatte_Global] (
+    [ID] INT NOT NULL,
+    [AbMenge] FLOAT NULL,
+    [Rabatt] FLOAT NULL,
+    [RundungAuf] INT NULL,
+    PRIMARY KEY ([ID])
+);
+GO
+-- TextBausteine (typed DataSet tblTextbausteine, the text blocks, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.TextBausteine') IS NULL
+CREATE TABLE [dbo].[TextBausteine] (
+    [Nummer] INT NOT NULL,
+    [Kuerzel] NVARCHAR(255) NULL,
+    [Bezeichnung] NVARCHAR(255) NULL,
+    [Text] NVARCHAR(MAX) NULL,
+    PRIMARY KEY ([Nummer])
+);
+GO
+-- VorSchlussTexte (typed DataSet tblVorSchlussTexte, the opening and closing texts of the documents, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.VorSchlussTexte') IS NULL
+CREATE TABLE [dbo].[VorSchlussTexte] (
+    [Nummer] INT NOT NULL,
+    [Kennung] SMALLINT NOT NULL,
+    [Bezeichnung] NVARCHAR(255) NULL,
+    [Text] NVARCHAR(MAX) NULL,
+    [Standard] BIT NULL,
+    PRIMARY KEY ([Nummer], [Kennung])
+);
+GO
+-- Artikel_WarGr_EigeneArtNr (typed DataSet tblArtikel_WarGr_EigeneArtNr, own article number ranges per product group, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.Artikel_WarGr_EigeneArtNr') IS NULL
+CREATE TABLE [dbo].[Artikel_WarGr_EigeneArtNr] (
+    [WarGr] NVARCHAR(255) NOT NULL,
+    [AnfangEigeneArtikelNummer] NVARCHAR(255) NULL,
+    PRIMARY KEY ([WarGr])
+);
+GO
+-- Artikel_KNV_Biblio (typed DataSet tblArtikel_KNV_Biblio, the KNV access data of each workstation, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.Artikel_KNV_Biblio') IS NULL
+CREATE TABLE [dbo].[Artikel_KNV_Biblio] (
+    [ProgID] NVARCHAR(255) NOT NULL,
+    [SortID] INT NOT NULL,
+    [LieferantNr] INT NULL,
+    [Login] NVARCHAR(255) NULL,
+    [Pwd] NVARCHAR(255) NULL,
+    [VKN] NVARCHAR(255) NULL,
+    [VKImportProzZuschlag] FLOAT NULL,
+    [CDDB] NVARCHAR(255) NULL,
+    [PfadZuCD] NVARCHAR(255) NULL,
+    PRIMARY KEY ([ProgID], [SortID])
+);
+GO
+-- Artikel_KOE_Biblio (typed DataSet tblArtikel_KOE_Biblio, the KOE access data of each workstation, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.Artikel_KOE_Biblio') IS NULL
+CREATE TABLE [dbo].[Artikel_KOE_Biblio] (
+    [ProgID] NVARCHAR(255) NOT NULL,
+    [SortID] INT NOT NULL,
+    [LieferantNr] INT NULL,
+    [Login] NVARCHAR(255) NULL,
+    [Pwd] NVARCHAR(255) NULL,
+    [VKN] NVARCHAR(255) NULL,
+    [VKImportProzZuschlag] FLOAT NULL,
+    [CDDB] NVARCHAR(255) NULL,
+    [PfadZuCD] NVARCHAR(255) NULL,
+    PRIMARY KEY ([ProgID], [SortID])
+);
+GO
+-- Artikel_Bratavan_Biblio (typed DataSet tblArtikel_Bratavan_Biblio, the Bratavan access data of each workstation, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.Artikel_Bratavan_Biblio') IS NULL
+CREATE TABLE [dbo].[Artikel_Bratavan_Biblio] (
+    [ProgID] NVARCHAR(255) NOT NULL,
+    [SortID] INT NOT NULL,
+    [LieferantNr] INT NULL,
+    [Login] NVARCHAR(255) NULL,
+    [Pwd] NVARCHAR(255) NULL,
+    [VKN] NVARCHAR(255) NULL,
+    [VKImportProzZuschlag] FLOAT NULL,
+    [CDDB] NVARCHAR(255) NULL,
+    [PfadZuCD] NVARCHAR(255) NULL,
+    PRIMARY KEY ([ProgID], [SortID])
+);
+GO
+-- Artikel_UMBREIT_Biblio (typed DataSet tblArtikel_Umbreit_Biblio, the UMBREIT access data of each workstation, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.Artikel_UMBREIT_Biblio') IS NULL
+CREATE TABLE [dbo].[Artikel_UMBREIT_Biblio] (
+    [ProgID] NVARCHAR(255) NOT NULL,
+    [SortID] INT NOT NULL,
+    [LieferantNr] INT NULL,
+    [Login] NVARCHAR(255) NULL,
+    [Pwd] NVARCHAR(255) NULL,
+    [VKN] NVARCHAR(255) NULL,
+    [VKImportProzZuschlag] FLOAT NULL,
+    [CDDB] NVARCHAR(255) NULL,
+    [PfadZuCD] NVARCHAR(255) NULL,
+    PRIMARY KEY ([ProgID], [SortID])
+);
+GO
+-- Artikel_VLB_Biblio (typed DataSet tblArtikel_VLB_Biblio, the VLB access data of each workstation, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.Artikel_VLB_Biblio') IS NULL
+CREATE TABLE [dbo].[Artikel_VLB_Biblio] (
+    [ProgID] NVARCHAR(255) NOT NULL,
+    [SortID] INT NOT NULL,
+    [LieferantNr] INT NULL,
+    [Login] NVARCHAR(255) NULL,
+    [Pwd] NVARCHAR(255) NULL,
+    [VKN] NVARCHAR(255) NULL,
+    [VKImportProzZuschlag] FLOAT NULL,
+    [CDDB] NVARCHAR(255) NULL,
+    [PfadZuCD] NVARCHAR(255) NULL,
+    PRIMARY KEY ([ProgID], [SortID])
+);
+GO
+-- AdrFavLieferant (typed DataSet tblFavLieferant, the preferred suppliers, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.AdrFavLieferant') IS NULL
+CREATE TABLE [dbo].[AdrFavLieferant] (
+    [ID] INT NOT NULL,
+    [LieferantNr] INT NULL,
+    PRIMARY KEY ([ID])
+);
+GO
+-- Bank (typed DataSet Bank, the bank accounts of the invoicing program)
+IF OBJECT_ID(N'dbo.Bank') IS NULL
+CREATE TABLE [dbo].[Bank] (
+    [Id] INT NOT NULL,
+    [Name] NVARCHAR(255) NULL,
+    [BLZ] NVARCHAR(255) NULL,
+    [Konto] NVARCHAR(255) NULL,
+    [Inhaber] NVARCHAR(255) NULL,
+    PRIMARY KEY ([Id])
+);
+GO
+-- FilialModul2_Filialen (typed DataSet tbl_FilialModul2_Filialen, the branches of the branch network, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.FilialModul2_Filialen') IS NULL
+CREATE TABLE [dbo].[FilialModul2_Filialen] (
+    [FilialID] INT NOT NULL,
+    [Name] NVARCHAR(255) NULL,
+    [AdressNrIntern] INT NULL,
+    [FilialverbundAdressID] INT NULL,
+    [isArtikeldatenSenden] BIT NULL,
+    [isAdressdatenLieferantenSenden] BIT NULL,
+    [isAdressdatenKundenSenden] BIT NULL,
+    [isAdressdatenPersonalSenden] BIT NULL,
+    [isRechnungskunde] BIT NULL,
+    [isLieferscheinkunde] BIT NULL,
+    [isEigeneKoerperschaft] BIT NULL,
+    PRIMARY KEY ([FilialID])
+);
+GO
+-- FilialModul2_Filialverbund (typed DataSet tbl_FilialModul2_Filialverbund, the branch network, settings 010_BelletraProgrammeinstellungen)
+IF OBJECT_ID(N'dbo.FilialModul2_Filialverbund') IS NULL
+CREATE TABLE [dbo].[FilialModul2_Filialverbund] (
+    [FilialverbundID] INT NOT NULL,
+    [Name] NVARCHAR(255) NULL,
+    [HauptfilialeID] INT NULL,
+    PRIMARY KEY ([FilialverbundID])
+);
+GO

@@ -5134,3 +5134,114 @@ CREATE TABLE [dbo].[System_Dialog_Antworten] (
     [ParentForm] NVARCHAR(100) NULL, [FormTag] NVARCHAR(100) NULL, [Meldungstext] NVARCHAR(MAX) NULL,
     [JaText] NVARCHAR(100) NULL, [NeinText] NVARCHAR(100) NULL)
 GO
+
+-- 093_QuateroFiBu: the FiBu export. FiBu_Export_Auswahl holds the bookings a workstation has
+-- chosen for the export (the Access front end's Fibu_AuswahlExportieren writes the file from the
+-- checked rows); GetFiBu_ExportEingrenzung fills it from the debtors' (Modul 0) or creditors'
+-- (Modul 1) bookings by the filter and returns it. "%" leaves a text range open.
+IF OBJECT_ID(N'dbo.FiBu_Export_Auswahl') IS NULL
+CREATE TABLE [dbo].[FiBu_Export_Auswahl] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] NVARCHAR(50) NOT NULL, [Modul] INT NOT NULL,
+    [IDBuchTab] BIGINT NOT NULL, [Auswahl] BIT NOT NULL DEFAULT (1), [BuchDatum] DATETIME NULL, [RechNr] NVARCHAR(255) NULL,
+    [VorgNr] NVARCHAR(255) NULL, [BelegNr] NVARCHAR(255) NULL, [Kundennummer] INT NULL, [Name1] NVARCHAR(255) NULL,
+    [Konto] NVARCHAR(50) NULL, [GegenKonto] NVARCHAR(50) NULL, [KontoEvrovan] NVARCHAR(50) NULL, [Betrag] DECIMAL(18, 2) NULL,
+    [UST] FLOAT NULL, [Kostenstelle] NVARCHAR(50) NULL, [RechnungDatum] DATETIME NULL, [Bemerkung] NVARCHAR(MAX) NULL,
+    [FiBuGebucht] BIT NULL)
+GO
+-- The FiBu configurations found in the data folder's CFG\FIBUK*.CFG files (FiBuUpdateVerfügbareFiBus).
+IF OBJECT_ID(N'dbo.FIBUs_Dateinamen') IS NULL
+CREATE TABLE [dbo].[FIBUs_Dateinamen] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Beschreibung] NVARCHAR(40) NULL, [FiBu] NVARCHAR(10) NULL)
+GO
+-- The FiBu account of each booking kind (AccessKey: the member name; Modul 0 debtors, 1 creditors).
+IF OBJECT_ID(N'dbo.FiBu_Konten_Zuordnung') IS NULL
+CREATE TABLE [dbo].[FiBu_Konten_Zuordnung] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [AccessKey] NVARCHAR(100) NOT NULL, [Modul] INT NOT NULL,
+    [Evrovan] BIT NOT NULL DEFAULT (1), [MwSt] FLOAT NULL, [Konto] NVARCHAR(50) NULL)
+GO
+CREATE PROCEDURE [dbo].[GetFiBu_ExportEingrenzung] @VonAdrNummer int, @BisAdrNummer int, @VonAdrName nvarchar(255), @BisAdrName nvarchar(255),
+    @VonRechNr nvarchar(255), @BisRechNr nvarchar(255), @VonVorgNr nvarchar(255), @BisVorgNr nvarchar(255), @VonBelegNr nvarchar(255), @BisBelegNr nvarchar(255),
+    @VonKonto nvarchar(50), @BisKonto nvarchar(50), @VonGegenKonto nvarchar(50), @BisGegenKonto nvarchar(50), @VonUST float, @BisUST float,
+    @Sachbearbeiter nvarchar(255), @VonBuchDatum datetime, @BisBuchDatum datetime, @FiBuExportiert int, @RechnerID nvarchar(50), @Modul int
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM FiBu_Export_Auswahl WHERE RechnerId = @RechnerID
+    IF @Modul = 0
+        INSERT INTO FiBu_Export_Auswahl (RechnerId, Modul, IDBuchTab, BuchDatum, RechNr, VorgNr, Kundennummer, Name1, Konto, GegenKonto, KontoEvrovan, Betrag, UST, Kostenstelle, RechnungDatum, Bemerkung, FiBuGebucht)
+        SELECT @RechnerID, 0, b.ID, b.Datum, b.RechNr, b.VorgNr, b.KdNr, (SELECT MIN(a.Name1) FROM Adressen a WHERE a.Nummer = b.KdNr), b.KontoFiBu, r.Konto, b.KontoEvrovan, b.Betrag, r.UST, ISNULL(b.KST, r.Kostenstelle), r.RechDatum, b.Bemerkung, b.FiBuGebucht
+        FROM DebiVerw_Buchungen b LEFT OUTER JOIN DebiVerw_Rechnungen r ON r.RechNr = b.RechNr
+        WHERE b.KdNr BETWEEN @VonAdrNummer AND @BisAdrNummer AND b.Datum BETWEEN @VonBuchDatum AND @BisBuchDatum
+          AND (@VonRechNr = N'%' OR b.RechNr >= @VonRechNr) AND (@BisRechNr = N'%' OR b.RechNr <= @BisRechNr)
+          AND (@VonVorgNr = N'%' OR b.VorgNr >= @VonVorgNr) AND (@BisVorgNr = N'%' OR b.VorgNr <= @BisVorgNr)
+          AND (@VonKonto = N'%' OR b.KontoFiBu >= @VonKonto) AND (@BisKonto = N'%' OR b.KontoFiBu <= @BisKonto)
+          AND (@VonGegenKonto = N'%' OR r.Konto >= @VonGegenKonto) AND (@BisGegenKonto = N'%' OR r.Konto <= @BisGegenKonto)
+          AND ISNULL(r.UST, 0) BETWEEN @VonUST AND @BisUST
+          AND (ISNULL(@Sachbearbeiter, N'%') = N'%' OR r.Sachbearbeiter = @Sachbearbeiter)
+          AND (@FiBuExportiert = 2 OR b.FiBuGebucht = @FiBuExportiert)
+    ELSE
+        INSERT INTO FiBu_Export_Auswahl (RechnerId, Modul, IDBuchTab, BuchDatum, RechNr, VorgNr, BelegNr, Kundennummer, Name1, Konto, GegenKonto, KontoEvrovan, Betrag, UST, Kostenstelle, RechnungDatum, Bemerkung, FiBuGebucht)
+        SELECT @RechnerID, 1, b.ID, b.Datum, b.RechNr, b.VorgNr, r.BelegNr, b.LiefNr, (SELECT MIN(a.Name1) FROM Adressen a WHERE a.Nummer = b.LiefNr), b.KontoFiBu, r.Konto, b.KontoEvrovan, b.Betrag, r.UST, ISNULL(b.KST, r.Kostenstelle), r.RechDatum, b.Bemerkung, b.FiBuGebucht
+        FROM KrediVerw_Buchungen b LEFT OUTER JOIN KrediVerw_Rechnungen r ON r.RechNr = b.RechNr AND r.LiefNr = b.LiefNr
+        WHERE b.LiefNr BETWEEN @VonAdrNummer AND @BisAdrNummer AND b.Datum BETWEEN @VonBuchDatum AND @BisBuchDatum
+          AND (@VonRechNr = N'%' OR b.RechNr >= @VonRechNr) AND (@BisRechNr = N'%' OR b.RechNr <= @BisRechNr)
+          AND (@VonVorgNr = N'%' OR b.VorgNr >= @VonVorgNr) AND (@BisVorgNr = N'%' OR b.VorgNr <= @BisVorgNr)
+          AND (@VonBelegNr = N'%' OR r.BelegNr >= @VonBelegNr) AND (@BisBelegNr = N'%' OR r.BelegNr <= @BisBelegNr)
+          AND (@VonKonto = N'%' OR b.KontoFiBu >= @VonKonto) AND (@BisKonto = N'%' OR b.KontoFiBu <= @BisKonto)
+          AND (@VonGegenKonto = N'%' OR r.Konto >= @VonGegenKonto) AND (@BisGegenKonto = N'%' OR r.Konto <= @BisGegenKonto)
+          AND ISNULL(r.UST, 0) BETWEEN @VonUST AND @BisUST
+          AND (ISNULL(@Sachbearbeiter, N'%') = N'%' OR r.Sachbearbeiter = @Sachbearbeiter)
+          AND (@FiBuExportiert = 2 OR b.FiBuGebucht = @FiBuExportiert)
+    SELECT * FROM FiBu_Export_Auswahl WHERE RechnerId = @RechnerID ORDER BY BuchDatum, ID
+END
+GO
+-- 003 short letters (KurzBrief): letters, their recipients, the users' signatures
+IF OBJECT_ID(N'KurzBriefBrief') IS NULL
+CREATE TABLE [dbo].[KurzBriefBrief] (
+    [BriefID] INT IDENTITY(1,1) NOT NULL,
+    [Sachbearbeiter] NVARCHAR(100) NULL,
+    [Betreff] NVARCHAR(255) NULL,
+    [RTFText] NVARCHAR(MAX) NULL,
+    [Datum] DATETIME NULL,
+    [RegieVorgang] NVARCHAR(50) NULL,
+    [ProjektVorgang] NVARCHAR(50) NULL,
+    [BestellVorgang] NVARCHAR(50) NULL,
+    [RTF] NVARCHAR(MAX) NULL,
+    [gedrucktam] DATETIME NULL,
+    [UnserZeichen] NVARCHAR(50) NULL,
+    [UnsereNachricht] DATETIME NULL,
+    CONSTRAINT [PK_KurzBriefBrief] PRIMARY KEY ([BriefID])
+);
+GO
+IF OBJECT_ID(N'KurzBriefUser') IS NULL
+CREATE TABLE [dbo].[KurzBriefUser] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [KundenNr] INT NULL,
+    [BriefId] INT NULL,
+    [Anrede] NVARCHAR(50) NULL,
+    [Name1] NVARCHAR(100) NULL,
+    [Name2] NVARCHAR(100) NULL,
+    [Name3] NVARCHAR(100) NULL,
+    [zuHänden] NVARCHAR(100) NULL,
+    [Straße] NVARCHAR(100) NULL,
+    [PLZ] NVARCHAR(20) NULL,
+    [Ort] NVARCHAR(100) NULL,
+    [Land] NVARCHAR(50) NULL,
+    [IhrZeichen] NVARCHAR(50) NULL,
+    [IhreNachricht] DATETIME NULL,
+    [Fax] NVARCHAR(50) NULL,
+    [Tel] NVARCHAR(50) NULL,
+    [eMail] NVARCHAR(100) NULL,
+    [KundenGr] INT NULL,
+    CONSTRAINT [PK_KurzBriefUser] PRIMARY KEY ([ID])
+);
+GO
+IF OBJECT_ID(N'KurzBriefSignaturen') IS NULL
+CREATE TABLE [dbo].[KurzBriefSignaturen] (
+    [ID] INT IDENTITY(1,1) NOT NULL,
+    [Bezeichnung] NVARCHAR(100) NULL,
+    [Signaturtext] NVARCHAR(MAX) NULL,
+    [UserID] INT NULL,
+    CONSTRAINT [PK_KurzBriefSignaturen] PRIMARY KEY ([ID])
+);
+GO

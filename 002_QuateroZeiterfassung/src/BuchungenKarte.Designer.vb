@@ -46,7 +46,7 @@ Partial Class BuchungenKarte
         Me.Name = "BuchungenKarte"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.Default
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.Text = "BuchungenKarte"
         Me.ResumeLayout(False)
 

@@ -18,7 +18,6 @@ Partial Public Class MobileZeiten
     Private TDintAZModell As Integer = -1
     Private blnTagesdetails As Boolean = False
     Private blnLoaded As Boolean = False
-    Private Property MobileZEProvider As ZFAppAustauschProvider
     Private objVelbefenServiceProvider As New ServiceProvider()
     ''' <summary>
     ''' Fixed to the first day of the month in which the form is created. The row highlighting
@@ -285,13 +284,13 @@ Partial Public Class MobileZeiten
         If IsNothing(objWaitDialog) Then
             objWaitDialog = New ImExportWarteFeld
             objWaitDialog.AnzeigeText = "Mobile Datensätze werden gebucht ... "
-            objWaitDialog.Picture = ImExportWarteFeld.ImExportGif.ImportGif
+            objWaitDialog.Picture = ImExportWarteFeld.ImExportGif.CloudImport
             objWaitDialog.Show()
             ' Lets the new dialog paint before the save below blocks the UI thread.
             Application.DoEvents()
         Else
             objWaitDialog.AnzeigeText = "Mobile Datensätze werden gebucht ... "
-            objWaitDialog.Picture = ImExportWarteFeld.ImExportGif.ImportGif
+            objWaitDialog.Picture = ImExportWarteFeld.ImExportGif.CloudImport
         End If
 
         ' Grid edits are saved on the UI thread before the background booking starts.

@@ -265,7 +265,7 @@ Partial Public Class MobileZeiten
 			Next
 
 			If zeige Then
-				EvrovanMsgBox.Show(ZuzeigendeMonteure, EvrovanMsgBoxStyle.OKOnlyInformation, "OK", "", "MobileZeiten", "KeinAZImport", "Kein AZ-Modell zugewiesen")
+				EvrovanMsgBox.Show(ZuzeigendeMonteure, EvrovanMsgBoxStyle.PictureInformation, "OK", "", "MobileZeiten", "KeinAZImport", "Kein AZ-Modell zugewiesen")
 			End If
 
 			' The hint dialog appears only when the setting chkMeldungAb is true and at least one
@@ -294,7 +294,7 @@ Partial Public Class MobileZeiten
 		Catch ex As Exception
 			' Errors are only logged, not shown. If one occurs before the DELETE, the selected
 			' rows stay in the staging table.
-			ProgLog.Anlegen(ProgLog.EvrovanModul.ZeitErf, "MobileZeiten buchen Fehler: " + ex.Message + "; " + ex.StackTrace, ProgLog.Wichtigkeit.Fehler)
+			ProgLog.Anlegen(ProgLog.EvrovanModul.ZeitErf, "MobileZeiten buchen Fehler: " + ex.Message + "; " + ex.StackTrace, ProgLog.Wichtigkeit.kritisch)
 		End Try
 	End Sub
 #End Region
@@ -303,14 +303,14 @@ Partial Public Class MobileZeiten
 		' The wait dialog is created once and reused, and only its text and picture are reset on
 		' later clicks.
 		If IsNothing(objWaitDialog) Then
-			objWaitDialog = New Zeiterfassung.Velbefen.ImExportWarteFeld
+			objWaitDialog = New Velbefen.ImExportWarteFeld
 			objWaitDialog.AnzeigeText = "Importieren der Baustellendaten wird ausgeführt ... "
-			objWaitDialog.Picture = Zeiterfassung.Velbefen.ImExportWarteFeld.ImExportGif.Kreis
+			objWaitDialog.Picture = Velbefen.ImExportWarteFeld.ImExportGif.Status
 			objWaitDialog.Show()
 			Application.DoEvents()
 		Else
 			objWaitDialog.AnzeigeText = "Importieren der Baustellendaten wird ausgeführt ... "
-			objWaitDialog.Picture = Zeiterfassung.Velbefen.ImExportWarteFeld.ImExportGif.Kreis
+			objWaitDialog.Picture = Velbefen.ImExportWarteFeld.ImExportGif.Status
 		End If
 
 		' A click while the import is still running starts nothing new.
@@ -325,13 +325,13 @@ Partial Public Class MobileZeiten
 
 	Private Sub AppZeitenAbrufen()
 		If IsNothing(objWaitDialog) Then
-			objWaitDialog = New Zeiterfassung.Velbefen.ImExportWarteFeld
+			objWaitDialog = New Velbefen.ImExportWarteFeld
 			objWaitDialog.Show()
 			Application.DoEvents()
 		End If
 
 		objWaitDialog.AnzeigeText = "Importiere Zeiten aus der App ..."
-		objWaitDialog.Picture = Zeiterfassung.Velbefen.ImExportWarteFeld.ImExportGif.Kreis
+		objWaitDialog.Picture = Velbefen.ImExportWarteFeld.ImExportGif.Status
 
 		' The same wait dialog is shared with the cloud import; a click while the app import is
 		' busy starts nothing.

@@ -26,8 +26,8 @@ Partial Public Class MobileZeiten
                 syBtnCloudImport.Enabled = False
                 lblKeineZugangsdaten.Visible = True
                 If oeffneVorgaben = True Then
-                    EvrovanMsgBox.Show("Bitte Evrovan Cloud Zugangsdaten eintragen!", EvrovanMsgBoxStyle.OKOnly)
-                    VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Zeiterfassung, "Velbefen", True, Nothing, VorgabeBaumConfigFile.Standard)
+                    EvrovanMsgBox.Show("Bitte Evrovan Cloud Zugangsdaten eintragen!", EvrovanMsgBoxStyle.ButtonOKOnly)
+                    VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Zeiterfassung, "Velbefen", True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
                     ' The retry passes False so this branch cannot open the settings dialog a
                     ' second time; the recursion here is at most one level deep.
                     If GetVelbefenConString(False) = True Then
@@ -49,10 +49,10 @@ Partial Public Class MobileZeiten
                     Cmd.Parameters.AddWithValue("@Schluessel", VelbefenRegSchlüssel)
                     VelbefenConString = Cmd.ExecuteScalar()
                     If VelbefenConString Is Nothing Then
-                        Dim Res As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Ihre Kundendaten stimmen nicht, bitte überprüfen Sie die Einstellungen.", EvrovanMsgBoxStyle.YesNo,
+                        Dim Res As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Ihre Kundendaten stimmen nicht, bitte überprüfen Sie die Einstellungen.", EvrovanMsgBoxStyle.ButtonYesNo,
                                                   "Einstellungen", "OK", "Falsche Kundendaten!")
-                        If Res = EvrovanMsgBoxResult.Yes Then
-                            VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Zeiterfassung, "Velbefen", True, Nothing, VorgabeBaumConfigFile.Standard)
+                        If Res = EvrovanMsgBoxResult.EvrovanYes Then
+                            VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Zeiterfassung, "Velbefen", True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
                             ' The retry shows the mismatch question again, so the user can loop
                             ' through the settings as long as they keep answering Yes.
                             If GetVelbefenConString(False) = True Then
@@ -80,7 +80,7 @@ Partial Public Class MobileZeiten
                 ' string is kept.
                 If Not KDDaten Is Nothing AndAlso KDDaten.Key = VelbefenRegSchlüssel Then
                     If Not KDDaten.Aktiv Then
-                        EvrovanMsgBox.Show("Ihre Kundendaten sind nicht aktiv.", EvrovanMsgBoxStyle.OKOnly,
+                        EvrovanMsgBox.Show("Ihre Kundendaten sind nicht aktiv.", EvrovanMsgBoxStyle.ButtonOKOnly,
                                         "Nicht aktiv")
                         Return False
                     End If
@@ -90,10 +90,10 @@ Partial Public Class MobileZeiten
                     objVelbefenServiceProvider.SetConString(VelbefenConString)
                     Return True
                 Else
-                    Dim Res As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Ihre Kundendaten stimmen nicht, bitte überprüfen Sie die Einstellungen.", EvrovanMsgBoxStyle.YesNo,
+                    Dim Res As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Ihre Kundendaten stimmen nicht, bitte überprüfen Sie die Einstellungen.", EvrovanMsgBoxStyle.ButtonYesNo,
                                         "Einstellungen", "OK", "Falsche Kundendaten!")
-                    If Res = EvrovanMsgBoxResult.Yes Then
-                        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Zeiterfassung, "Velbefen", True, Nothing, VorgabeBaumConfigFile.Standard)
+                    If Res = EvrovanMsgBoxResult.EvrovanYes Then
+                        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Zeiterfassung, "Velbefen", True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
                         ' Same retry as in the SQL branch; it repeats for as long as the user
                         ' keeps choosing Yes.
                         If GetVelbefenConString(False) = True Then
@@ -160,17 +160,17 @@ Partial Public Class MobileZeiten
                     ' Example: "Vorg.:4711, Mont.: 12, Dat.: ..., Von: 07:30, Bis: 16:00, Bem.:
                     ' ...", with the date as dd.MM.yyyy and the times as HH:mm.
                     strLogInfo = String.Format(strLogInfo, strVorgNr, intMonteurNr, dtDatum.ToString("dd.MM.yyyy"), dtZeitVon.ToString("HH:mm"), dtZeitBis.ToString("HH:mm"), strBemerk)
-                    ProgLog.Anlegen(ProgLog.EvrovanModul.Lesevorgänge, strLogInfo, ProgLog.Wichtigkeit.Info)
+                    ProgLog.Anlegen(ProgLog.EvrovanModul.ZeitErf, strLogInfo, ProgLog.Wichtigkeit.unkritisch)
                 End If
             Next
         Catch ex As Exception
-            ProgLog.Anlegen(ProgLog.EvrovanModul.Lesevorgänge, "Fehler beim Löschen-ProgLog für MobZeContainer", ProgLog.Wichtigkeit.Fehler)
+            ProgLog.Anlegen(ProgLog.EvrovanModul.ZeitErf, "Fehler beim Löschen-ProgLog für MobZeContainer", ProgLog.Wichtigkeit.kritisch)
         End Try
 
         ' Only rows with Auswahl = 1 in the table are removed; the grid selection and the question
         ' text play no part in what gets deleted.
-        Select Case EvrovanMsgBox.Show(strMsg, EvrovanMsgBoxStyle.YesNoAnd, "löschen", "nicht löschen", "MobileZeiten", "DatenLöschen", "Datensatz löschen")
-            Case EvrovanMsgBoxResult.Yes
+        Select Case EvrovanMsgBox.Show(strMsg, EvrovanMsgBoxStyle.ButtonYesNo, "löschen", "nicht löschen", "MobileZeiten", "DatenLöschen", "Datensatz löschen")
+            Case EvrovanMsgBoxResult.EvrovanYes
                 ZeitErfConnect.SqlConnector.RunSql("DELETE FROM ZeitErf_TOMTOMBuchungen WHERE Auswahl = 1")
         End Select
         ' Reloads in every case, so the grid matches the table after SaveChanges even when nothing

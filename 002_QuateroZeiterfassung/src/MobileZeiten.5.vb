@@ -303,7 +303,7 @@ Partial Public Class MobileZeiten
     'Prüft die eingetragenen Zeiten auf Plausibilität.
     Private Sub ZeitenPruefen()
         ' The permission check runs before any dialog or background work is started.
-        If Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.MobileZeitenOrganisieren, True) Then Exit Sub
+        If Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.MobZEAdmintool, True) Then Exit Sub
         Try
             Windows.Forms.Cursor.Current = Cursors.WaitCursor
             ' The wait dialog is created once and then reused. Later calls only reset its text and
@@ -311,12 +311,12 @@ Partial Public Class MobileZeiten
             If IsNothing(objWaitDialog) Then
                 objWaitDialog = New ImExportWarteFeld
                 objWaitDialog.AnzeigeText = "Bitte Warten... Zeiten werden überprüft."
-                objWaitDialog.Picture = ImExportWarteFeld.ImExportGif.TomTomAktAufträge
+                objWaitDialog.Picture = ImExportWarteFeld.ImExportGif.Download
                 objWaitDialog.Show()
                 Application.DoEvents()
             Else
                 objWaitDialog.AnzeigeText = "Bitte Warten... Zeiten werden überprüft."
-                objWaitDialog.Picture = ImExportWarteFeld.ImExportGif.TomTomAktAufträge
+                objWaitDialog.Picture = ImExportWarteFeld.ImExportGif.Download
             End If
             ' Only one check runs at a time. Repeated requests while it is busy just refresh the
             ' wait dialog.

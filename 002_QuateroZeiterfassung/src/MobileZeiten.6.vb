@@ -219,7 +219,7 @@ Partial Public Class MobileZeiten
         ' The message appears only when the grid now has more rows than intCountDataBeforeImport.
         ' An import that only changes existing rows shows nothing.
         If intCountDataBeforeImport < DGVMZeiten.Rows.Count Then
-            EvrovanMsgBox.Show("Es wurden Datensätze Importiert!", EvrovanMsgBoxStyle.Information, "Datensätze Importiert")
+            EvrovanMsgBox.Show("Es wurden Datensätze Importiert!", EvrovanMsgBoxStyle.PictureInformation, "Datensätze Importiert")
         End If
 
     End Sub
@@ -236,7 +236,7 @@ Partial Public Class MobileZeiten
         SetLastImportTime()
         getZeiten()
         If intCountDataBeforeImport < DGVMZeiten.Rows.Count Then
-            EvrovanMsgBox.Show("Es wurden Datensätze Importiert!", EvrovanMsgBoxStyle.Information, "Datensätze Importiert")
+            EvrovanMsgBox.Show("Es wurden Datensätze Importiert!", EvrovanMsgBoxStyle.PictureInformation, "Datensätze Importiert")
         End If
     End Sub
 
@@ -273,7 +273,7 @@ Partial Public Class MobileZeiten
                     ' This text version exists only for the log. The database receives the
                     ' parameterised strCmd.
                     strSql = "UPDATE ZeitErf_TOMTOMBuchungen SET Auswahl = {0}, Datum = '{1}', ZeitVon = '{2}', ZeitBis = '{3}', Pause = CONVERT(float,'{4}'), Bemerkung = '{5}', Kostenstelle = '{6}', Lohnart = {7}, Multi = CONVERT(float,'{8}'), Lohnkosten = CONVERT(float,'{9}') WHERE ID = {10}"
-                    ZeitErfAllgemein.addTempLog(String.Format(strSql, IIf(row("Auswahl") = True, 1, 0), row("Datum").ToString.Replace("'", "''"), row("ZeitVon").ToString.Replace("'", "''"), row("ZeitBis").ToString.Replace("'", "''"), row("Pause").ToString.Replace(",", "."), row("Bemerkung").ToString.Replace("'", "''"), row("Kostenstelle").ToString.Replace("'", "''"), IIf(IsDBNull(row("Lohnart")), "NULL", row("Lohnart")), row("Multi").ToString.Replace(",", "."), row("Lohnkosten").ToString.Replace(",", "."), row("ID")), Basis.ProgLog.Wichtigkeit.Sql, False)
+                    ZeitErfAllgemein.addTempLog(String.Format(strSql, IIf(row("Auswahl") = True, 1, 0), row("Datum").ToString.Replace("'", "''"), row("ZeitVon").ToString.Replace("'", "''"), row("ZeitBis").ToString.Replace("'", "''"), row("Pause").ToString.Replace(",", "."), row("Bemerkung").ToString.Replace("'", "''"), row("Kostenstelle").ToString.Replace("'", "''"), IIf(IsDBNull(row("Lohnart")), "NULL", row("Lohnart")), row("Multi").ToString.Replace(",", "."), row("Lohnkosten").ToString.Replace(",", "."), row("ID")), Basis.ProgLog.Wichtigkeit.unkritisch, False)
                     Using cmd As New SqlCommand(strCmd, ZeitErfConnect.SqlConnector.GetSqlCon())
                         ' The checkbox value is stored as 1 or 0.
                         cmd.Parameters.AddWithValue("@Auswahl", IIf(row("Auswahl") = True, 1, 0))

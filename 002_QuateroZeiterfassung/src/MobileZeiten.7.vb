@@ -68,25 +68,25 @@ Partial Public Class MobileZeiten
           Case "Datum", "ZeitVon", "ZeitBis"
             'Datentypenüberprüfung    
             If Basis.Datentypen.UtilDate.Convert(e.FormattedValue) <> Basis.Datentypen.UtilDate.Convert(Basis.Datentypen.UtilDate.Convert(DGVMZeiten.Rows(e.RowIndex).Cells(Feld).Value).ToString("HH:mm")) Then
-              ProgLog.Anlegen(ProgLog.EvrovanModul.Zeiterfassung, String.Format("{0}: von {1} auf {2} geändert.({3})", Feld, Basis.Datentypen.UtilDate.Convert(Basis.Datentypen.UtilDate.Convert(DGVMZeiten.Rows(e.RowIndex).Cells(Feld).Value).ToString("HH:mm")), Basis.Datentypen.UtilDate.Convert(e.FormattedValue), AZeit), ProgLog.Wichtigkeit.Normal)
+              ProgLog.Anlegen(ProgLog.EvrovanModul.ZeitErf, String.Format("{0}: von {1} auf {2} geändert.({3})", Feld, Basis.Datentypen.UtilDate.Convert(Basis.Datentypen.UtilDate.Convert(DGVMZeiten.Rows(e.RowIndex).Cells(Feld).Value).ToString("HH:mm")), Basis.Datentypen.UtilDate.Convert(e.FormattedValue), AZeit), ProgLog.Wichtigkeit.unkritisch)
             End If
 
           Case "Lohnkosten", "Multi", "Pause"
             'Datentypenüberprüfung    
             If Basis.Datentypen.UtilDouble.Convert(e.FormattedValue) <> Basis.Datentypen.UtilDouble.Convert(DGVMZeiten.Rows(e.RowIndex).Cells(Feld).Value, 0) Then
-              ProgLog.Anlegen(ProgLog.EvrovanModul.Zeiterfassung, String.Format("{0}: von {1} auf {2} geändert.({3})", Feld, Basis.Datentypen.UtilDouble.Convert(DGVMZeiten.Rows(e.RowIndex).Cells(Feld).Value, 0), Basis.Datentypen.UtilDouble.Convert(e.FormattedValue), AZeit), ProgLog.Wichtigkeit.Normal)
+              ProgLog.Anlegen(ProgLog.EvrovanModul.ZeitErf, String.Format("{0}: von {1} auf {2} geändert.({3})", Feld, Basis.Datentypen.UtilDouble.Convert(DGVMZeiten.Rows(e.RowIndex).Cells(Feld).Value, 0), Basis.Datentypen.UtilDouble.Convert(e.FormattedValue), AZeit), ProgLog.Wichtigkeit.unkritisch)
             End If
 
           Case "Bemerkung", "Kostenstelle"
             'Datentypenüberprüfung    
             If Basis.Datentypen.UtilString.Convert(e.FormattedValue) <> Basis.Datentypen.UtilString.Convert(DGVMZeiten.Rows(e.RowIndex).Cells(Feld).Value) Then
-              ProgLog.Anlegen(ProgLog.EvrovanModul.Zeiterfassung, String.Format("{0}: von {1} auf {2} geändert.({3})", Feld, Basis.Datentypen.UtilString.Convert(DGVMZeiten.Rows(e.RowIndex).Cells(Feld).Value), Basis.Datentypen.UtilString.Convert(e.FormattedValue), AZeit), ProgLog.Wichtigkeit.Normal)
+              ProgLog.Anlegen(ProgLog.EvrovanModul.ZeitErf, String.Format("{0}: von {1} auf {2} geändert.({3})", Feld, Basis.Datentypen.UtilString.Convert(DGVMZeiten.Rows(e.RowIndex).Cells(Feld).Value), Basis.Datentypen.UtilString.Convert(e.FormattedValue), AZeit), ProgLog.Wichtigkeit.unkritisch)
             End If
 
           Case "Lohnart"
             'Datentypenüberprüfung    
             If Basis.Datentypen.UtilInt.Convert(e.FormattedValue) <> Basis.Datentypen.UtilInt.Convert(DGVMZeiten.Rows(e.RowIndex).Cells(Feld).Value) Then
-              ProgLog.Anlegen(ProgLog.EvrovanModul.Zeiterfassung, String.Format("{0}: von {1} auf {2} geändert.({3})", Feld, Basis.Datentypen.UtilInt.Convert(DGVMZeiten.Rows(e.RowIndex).Cells(Feld).Value), Basis.Datentypen.UtilInt.Convert(e.FormattedValue), AZeit), ProgLog.Wichtigkeit.Normal)
+              ProgLog.Anlegen(ProgLog.EvrovanModul.ZeitErf, String.Format("{0}: von {1} auf {2} geändert.({3})", Feld, Basis.Datentypen.UtilInt.Convert(DGVMZeiten.Rows(e.RowIndex).Cells(Feld).Value), Basis.Datentypen.UtilInt.Convert(e.FormattedValue), AZeit), ProgLog.Wichtigkeit.unkritisch)
             End If
 
         End Select
@@ -94,7 +94,7 @@ Partial Public Class MobileZeiten
       Catch ex As Exception
         ' Yes keeps the cell in edit mode so the entry can be corrected; No throws the edit away
         ' and restores the old value.
-        If EvrovanMsgBox.Show(ex.Message, EvrovanMsgBoxStyle.YesNo, "bearbeiten", "abbrechen", "Falsches Format") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show(ex.Message, EvrovanMsgBoxStyle.ButtonYesNo, "bearbeiten", "abbrechen", "Falsches Format") = EvrovanMsgBoxResult.EvrovanYes Then
           e.Cancel = True
         Else
           DGVMZeiten.CancelEdit()

@@ -304,7 +304,7 @@ Partial Class MobileZeiten
         Me.btnBuchen.Location = New System.Drawing.Point(1132, 705)
         Me.btnBuchen.Name = "btnBuchen"
         Me.btnBuchen.Size = New System.Drawing.Size(105, 32)
-        Me.btnBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Groß
+        Me.btnBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnBuchen.EvrovanClickOnEnter = False
         Me.btnBuchen.EvrovanImageKey = "BuchenTasche"
         Me.btnBuchen.TabIndex = 11
@@ -440,7 +440,7 @@ Partial Class MobileZeiten
         Me.DGVMZeiten.EvrovanDGVColsNotInvisible = New String() {"MonatsabschlussGebucht"}
         Me.DGVMZeiten.EvrovanDGVEditColumns = Nothing
         Me.DGVMZeiten.EvrovanDGVRegistryKey = "ZeitErfMZeitenMain"
-        Me.DGVMZeiten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NoSave
+        Me.DGVMZeiten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.DGVMZeiten.EvrovanDGVStyle = True
         Me.DGVMZeiten.TabIndex = 0
         '
@@ -603,7 +603,7 @@ Partial Class MobileZeiten
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.MobileZeiten
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfMobileZeiten
         Me.GroupBox1.ResumeLayout(False)
         CType(Me.picBoxWait, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.EvrovanBindingNavigator1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -139,7 +139,7 @@ Partial Public Class Monatsabschluss
 
 
         EvrovanMsgBox.Show("Für den Monat " & Vormonat & " ist kein Monatsabschluss gemacht worden.",
-                        EvrovanMsgBoxStyle.Information + EvrovanMsgBoxStyle.YesOnly, "OK", "", "Monatsabschluss", "VormonatNGeb", "Vormonat nicht gebucht")
+                        EvrovanMsgBoxStyle.PictureInformation + EvrovanMsgBoxStyle.ButtonOKOnly, "OK", "", "Monatsabschluss", "VormonatNGeb", "Vormonat nicht gebucht")
 
 
         If Not IsNothing(objWaitDialog) Then

@@ -173,7 +173,7 @@ Partial Public Class Monatsabschluss
     Private Sub Monatsabschluss_Leave(sender As Object, e As EventArgs) Handles MyBase.Leave
         ' This needs at least one selected row. The Nummer cell is passed to the main window only
         ' if an address with that number exists in the employee group.
-        If Adresse.Exists(CInt(dgvMitarbeiter.SelectedRows(0).Cells("Nummer").Value), AdrGruppe.Mitarbeiter) Then
+        If Adresse.Exists(CInt(dgvMitarbeiter.SelectedRows(0).Cells("Nummer").Value), AdrGruppe.Personal) Then
             frmZeiterfMain.PersonalNr = CInt(dgvMitarbeiter.SelectedRows(0).Cells("Nummer").Value)
         End If
     End Sub

@@ -1320,7 +1320,7 @@ Partial Class Monatsabschluss
         Me.btnAbschließen.MinimumSize = New System.Drawing.Size(0, 32)
         Me.btnAbschließen.Name = "btnAbschließen"
         Me.btnAbschließen.Size = New System.Drawing.Size(105, 32)
-        Me.btnAbschließen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Lang
+        Me.btnAbschließen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAbschließen.EvrovanClickOnEnter = False
         Me.btnAbschließen.EvrovanImageKey = Nothing
         Me.btnAbschließen.TabIndex = 6
@@ -2519,7 +2519,7 @@ Partial Class Monatsabschluss
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.MonatsabschlussFrm
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfMonatsabschluss
         Me.EvrovanSplitContainer1.Panel1.ResumeLayout(False)
         Me.EvrovanSplitContainer1.Panel2.ResumeLayout(False)
         CType(Me.EvrovanSplitContainer1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -83,7 +83,7 @@ Partial Class ProgLogAbfrageFenster
         Me.btnAbbrechen.Location = New System.Drawing.Point(517, 367)
         Me.btnAbbrechen.Name = "btnAbbrechen"
         Me.btnAbbrechen.Size = New System.Drawing.Size(105, 32)
-        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAbbrechen.EvrovanClickOnEnter = False
         Me.btnAbbrechen.EvrovanImageKey = Nothing
         Me.btnAbbrechen.TabIndex = 4
@@ -98,7 +98,7 @@ Partial Class ProgLogAbfrageFenster
         Me.BtnOK.Location = New System.Drawing.Point(406, 367)
         Me.BtnOK.Name = "BtnOK"
         Me.BtnOK.Size = New System.Drawing.Size(105, 32)
-        Me.BtnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.BtnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.BtnOK.EvrovanClickOnEnter = False
         Me.BtnOK.EvrovanImageKey = Nothing
         Me.BtnOK.TabIndex = 5
@@ -119,7 +119,7 @@ Partial Class ProgLogAbfrageFenster
         Me.txtBeschreibung.EvrovanDataBoundProzentBox = False
         Me.txtBeschreibung.EvrovanFormatEnabled = False
         Me.txtBeschreibung.EvrovanFormatString = "#,##0.00"
-        Me.txtBeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Key
+        Me.txtBeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBeschreibung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBeschreibung.EvrovanOnFocusTextSelected = False
         Me.txtBeschreibung.EvrovanProzentAusgabeAktivieren = False
@@ -172,7 +172,7 @@ Partial Class ProgLogAbfrageFenster
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.H_AP019
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Zeiterfassung
         Me.Text = "Monatsabschluss neu erstellen"
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).EndInit()

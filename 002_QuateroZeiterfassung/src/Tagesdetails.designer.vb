@@ -221,7 +221,7 @@ Partial Class Tagesdetails
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Zeiterfassung_Tagesdetails
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfBuchungen
         Me.Text = "Tagesdetails"
         Me.EvrovanGroupBox1.ResumeLayout(False)
         Me.EvrovanGroupBox1.PerformLayout()

@@ -475,7 +475,7 @@ Public Class ZFDruckProvider
             'Druckvorbereitung
             Dim objDruck As New quatero.Druckengine.clsDruckAllgemein(
                 CType(IIf(nVorschau = True, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau,
-                    quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucker),
+                    quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken),
                     quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus), Basis.App.ProgPfad.DatenPfad, Basis.App.ProgPfad.LokalerPfad)
 
             ' An exception inside the loop jumps to the Catch, so EndeDruckschleife is not
@@ -634,7 +634,7 @@ Public Class ZFDruckProvider
             'Druckvorbereitung
             Dim objDruck As New quatero.Druckengine.clsDruckAllgemein(
                 CType(IIf(nVorschau = True, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau,
-                    quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucker),
+                    quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken),
                     quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus), Basis.App.ProgPfad.DatenPfad, Basis.App.ProgPfad.LokalerPfad)
 
             objDruck.StartDruckschleife()
@@ -767,7 +767,7 @@ Public Class ZFDruckProvider
             'Druckvorbereitung
             Dim objDruck As New quatero.Druckengine.clsDruckAllgemein(
                 CType(IIf(nVorschau = True, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau,
-                    quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucker),
+                    quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken),
                     quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus), Basis.App.ProgPfad.DatenPfad, Basis.App.ProgPfad.LokalerPfad)
 
             objDruck.StartDruckschleife()
@@ -896,7 +896,7 @@ Public Class ZFDruckProvider
             'Druckvorbereitung
             Dim objDruck As New quatero.Druckengine.clsDruckAllgemein(
                 CType(IIf(nVorschau = True, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau,
-                    quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucker),
+                    quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken),
                     quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus), Basis.App.ProgPfad.DatenPfad, Basis.App.ProgPfad.LokalerPfad)
 
             'Daten für Druckvorlage abrufen
@@ -1011,7 +1011,7 @@ Public Class ZFDruckProvider
             'Druckvorbereitung
             Dim objDruck As New quatero.Druckengine.clsDruckAllgemein(
                 CType(IIf(nVorschau = True, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau,
-                    quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucker),
+                    quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken),
                     quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus), Basis.App.ProgPfad.DatenPfad, Basis.App.ProgPfad.LokalerPfad)
 
             objDruck.StartDruckschleife()
@@ -1114,7 +1114,7 @@ Public Class ZFDruckProvider
             'Druckvorbereitung
             Dim objDruck As New quatero.Druckengine.clsDruckAllgemein(
                 CType(IIf(nVorschau = True, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau,
-                    quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucker),
+                    quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken),
                     quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus), Basis.App.ProgPfad.DatenPfad, Basis.App.ProgPfad.LokalerPfad)
 
 
@@ -1184,7 +1184,7 @@ Public Class ZFDruckProvider
             'Druckvorbereitung
             Dim objDruck As New quatero.Druckengine.clsDruckAllgemein(
                 CType(IIf(nVorschau = True, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau,
-                    quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucker),
+                    quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken),
                     quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus), Basis.App.ProgPfad.DatenPfad, Basis.App.ProgPfad.LokalerPfad)
 
 
@@ -1348,7 +1348,7 @@ Public Class ZFDruckProvider
 
             Dim objDruck As New quatero.Druckengine.clsDruckAllgemein(
                 CType(IIf(blnVorschau = True, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau,
-                    quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucker),
+                    quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken),
                     quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus), Basis.App.ProgPfad.DatenPfad, Basis.App.ProgPfad.LokalerPfad)
 
             ' Das Schleifenkennzeichen aktivieren 
@@ -1531,7 +1531,7 @@ Public Class ZFDruckProvider
 
             Dim objDruck As New quatero.Druckengine.clsDruckAllgemein(
                 CType(IIf(blnVorschau = True, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau,
-                    quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucker),
+                    quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken),
                     quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus), Basis.App.ProgPfad.DatenPfad, Basis.App.ProgPfad.LokalerPfad)
 
             Dim ds_Kopf As DataSet = Kopf_MonatsabschlussListe(MonatsString)
@@ -1663,7 +1663,7 @@ Public Class ZFDruckProvider
             'Druckvorbereitung
             Dim objDruck As New quatero.Druckengine.clsDruckAllgemein(
                 CType(IIf(blnVorschau = True, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau,
-                    quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucker),
+                    quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken),
                     quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus), Basis.App.ProgPfad.DatenPfad, Basis.App.ProgPfad.LokalerPfad)
 
             ' Das Schleifenkennzeichen aktivieren 
@@ -1762,7 +1762,7 @@ Public Class ZFDruckProvider
             'Druckvorbereitung
             Dim objDruck As New quatero.Druckengine.clsDruckAllgemein(
                 CType(IIf(blnVorschau = True, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau,
-                    quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucker),
+                    quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken),
                     quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus), Basis.App.ProgPfad.DatenPfad, Basis.App.ProgPfad.LokalerPfad)
 
             ' Das Schleifenkennzeichen aktivieren 

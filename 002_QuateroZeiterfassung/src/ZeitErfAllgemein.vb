@@ -133,7 +133,7 @@ Public Class ZeitErfAllgemein
                     TagesIstAZ.ToString, _
                     Pause.ToString, _
                     WebserviceZeiten.ToString(), _
-                    AW_Taktung), Wichtigkeit.Info)
+                    AW_Taktung), Wichtigkeit.unkritisch)
 
 
             ' Without a technician nothing is booked. The message box appears and False is
@@ -305,14 +305,14 @@ Public Class ZeitErfAllgemein
                                              Bemerkung,
                                              DatumVon,
                                              DatumBis
-                                            ), Wichtigkeit.Info)
+                                            ), Wichtigkeit.unkritisch)
                     ins.Execute()
                 End If
             Next
             ''>>> ENDE Die zu buchende Spanne wird interpretiert und in einem Dictionary zwischengespeichert <<<
         Catch ex As Exception
             MsgBox(ex.ToString)
-            addTempLog(ex.Message, Wichtigkeit.Fehler)
+            addTempLog(ex.Message, Wichtigkeit.kritisch)
         End Try
         Return True
     End Function
@@ -445,7 +445,7 @@ Public Class ZeitErfAllgemein
         ' Both failures show a message and return -1. On success the ModellID is returned, not the
         ' weekly model ID looked up below.
         If ArbeitszeitmodellID = 0 Then
-            EvrovanMsgBox.Show("Diesem Mitarbeiter ist kein Arbeitszeitmodell zugeordnet.", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Diesem Mitarbeiter ist kein Arbeitszeitmodell zugeordnet.", EvrovanMsgBoxStyle.ButtonOKOnly)
             getArbeitszeitmodell = -1
             Exit Function
         End If
@@ -455,7 +455,7 @@ Public Class ZeitErfAllgemein
         ArbeitsModellID = UtilInt.NZ(ZeitErfConnect.SqlConnector.GetOneValue("Select StandardWochenModellID FROM ZF_Modelle_SollMonatsArbeitszeiten WHERE ModellID = " & ArbeitszeitmodellID), -1)
 
         If ArbeitsModellID = -1 Then
-            EvrovanMsgBox.Show("Diesem Mitarbeiter ist nur ein Arbeitszeitmodell aus der alten Zeiterfassung zugeordnet", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Diesem Mitarbeiter ist nur ein Arbeitszeitmodell aus der alten Zeiterfassung zugeordnet", EvrovanMsgBoxStyle.ButtonOKOnly)
             getArbeitszeitmodell = -1
             Exit Function
         End If
@@ -691,7 +691,7 @@ Public Class ZeitErfAllgemein
     ''' </summary>
     Public Shared Sub addTempLog(ByVal Beschreibung As String, ByVal Wichtigkeit As Wichtigkeit, Optional ByVal useOwnCon As Boolean = False)
 
-        ProgLog.Anlegen(EvrovanModul.Zeiterfassung, "TEMP: " & Beschreibung, Wichtigkeit, useOwnCon)
+        ProgLog.Anlegen(EvrovanModul.ZeitErf, "TEMP: " & Beschreibung, Wichtigkeit, useOwnCon)
 
     End Sub
 
@@ -701,7 +701,7 @@ Public Class ZeitErfAllgemein
 
         cmd.Connection = ZeitErfConnect.SqlConnector.GetSqlCon
         cmd.CommandText = "DELETE FROM System_ProgLog WHERE Modul=@Modul AND Datum < DATEADD(day, @AelterAlsTage, GETDATE()) AND Beschreibung like 'TEMP: %'"
-        cmd.Parameters.AddWithValue("@Modul", UtilString.NZLeft(EvrovanModul.Zeiterfassung.ToString, 25))
+        cmd.Parameters.AddWithValue("@Modul", UtilString.NZLeft(EvrovanModul.ZeitErf.ToString, 25))
         ' The day count is negated for DATEADD, so 30 deletes TEMP entries of this module dated
         ' more than 30 days before now.
         cmd.Parameters.AddWithValue("@AelterAlsTage", ÄlterAlsTage * -1)
@@ -709,5 +709,21 @@ Public Class ZeitErfAllgemein
         cmd.ExecuteNonQuery()
 
     End Sub
+
+    ''' <summary>Kind of a booking (ZF_Personal_Zeiten.ZeitErfSonderTypen).</summary>
+    Public Enum ZeitErfSonderTypen
+        Normal = 0
+        Auslöse = 1
+        Zeitausgleich = 2
+        ÜberstundenBezahlt = 3
+        Ausstattung = 4
+    End Enum
+
+    ''' <summary>Kind of a time the web service hands in; picks the cost centre and wage type.</summary>
+    Public Enum Webservicezeiten
+        Undefiniert = 0
+        Anfahrtszeit = 1
+        Arbeitszeit = 2
+    End Enum
 
 End Class

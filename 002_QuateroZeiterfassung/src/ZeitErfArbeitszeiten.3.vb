@@ -299,7 +299,7 @@ Partial Public Class ZeitErfArbeitszeiten
 
     Private Sub cmdAZLöschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAZLöschen.Click
         ' Only a No result cancels. Every other result of the dialog goes on to delete.
-        If EvrovanMsgBox.Show("Möchten Sie das Ausgewählte Arbeitszeitmodell wirklich löschen?", EvrovanMsgBoxStyle.AbortRetryIgnore, "Löschen", "Nicht Löschen") = EvrovanMsgBoxResult.No Then Exit Sub
+        If EvrovanMsgBox.Show("Möchten Sie das Ausgewählte Arbeitszeitmodell wirklich löschen?", EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Nicht Löschen") = EvrovanMsgBoxResult.EvrovanNo Then Exit Sub
 
 
         Dim cmd As New SqlCommand

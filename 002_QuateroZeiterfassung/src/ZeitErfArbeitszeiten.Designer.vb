@@ -161,7 +161,7 @@ Partial Class ZeitErfArbeitszeiten
         Me.cmdBearbeiten.Location = New System.Drawing.Point(3, 594)
         Me.cmdBearbeiten.Name = "cmdBearbeiten"
         Me.cmdBearbeiten.Size = New System.Drawing.Size(105, 32)
-        Me.cmdBearbeiten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.cmdBearbeiten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmdBearbeiten.EvrovanClickOnEnter = False
         Me.cmdBearbeiten.EvrovanImageKey = Nothing
         Me.cmdBearbeiten.TabIndex = 144
@@ -176,7 +176,7 @@ Partial Class ZeitErfArbeitszeiten
         Me.cmdabbrechen.Location = New System.Drawing.Point(114, 594)
         Me.cmdabbrechen.Name = "cmdabbrechen"
         Me.cmdabbrechen.Size = New System.Drawing.Size(105, 32)
-        Me.cmdabbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.cmdabbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmdabbrechen.EvrovanClickOnEnter = False
         Me.cmdabbrechen.EvrovanImageKey = Nothing
         Me.cmdabbrechen.TabIndex = 145
@@ -226,7 +226,7 @@ Partial Class ZeitErfArbeitszeiten
         Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = "ZeitErfArbZSplittWidht"
-        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.FixedPanelDistance
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.EvrovanSplitContainer1.EvrovanSplitterLineEnabled = True
         Me.EvrovanSplitContainer1.TabIndex = 0
         '
@@ -286,7 +286,7 @@ Partial Class ZeitErfArbeitszeiten
         Me.GridArbZeitModell.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn4)
         Me.GridArbZeitModell.EvrovanDGVEditColumns = Nothing
         Me.GridArbZeitModell.EvrovanDGVRegistryKey = "EvrovanForm_GridArbZeitModell"
-        Me.GridArbZeitModell.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.none
+        Me.GridArbZeitModell.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.GridArbZeitModell.EvrovanDGVStyle = True
         Me.GridArbZeitModell.TabIndex = 0
         '
@@ -403,7 +403,7 @@ Partial Class ZeitErfArbeitszeiten
         Me.EvrovanSplitContainer3.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer3.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer3.EvrovanSCSplitterRegistryKey = Nothing
-        Me.EvrovanSplitContainer3.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.none
+        Me.EvrovanSplitContainer3.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.EvrovanSplitContainer3.TabIndex = 0
         '
         'EvrovanSplitContainer4
@@ -424,7 +424,7 @@ Partial Class ZeitErfArbeitszeiten
         Me.EvrovanSplitContainer4.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer4.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer4.EvrovanSCSplitterRegistryKey = Nothing
-        Me.EvrovanSplitContainer4.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.none
+        Me.EvrovanSplitContainer4.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.EvrovanSplitContainer4.TabIndex = 0
         '
         'sgbMitarbeiter
@@ -473,7 +473,7 @@ Partial Class ZeitErfArbeitszeiten
         Me.dgvMitarbeiter.EvrovanDGVColsNotInvisible = Nothing
         Me.dgvMitarbeiter.EvrovanDGVEditColumns = Nothing
         Me.dgvMitarbeiter.EvrovanDGVRegistryKey = ""
-        Me.dgvMitarbeiter.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.FormLoadWithoutEvents
+        Me.dgvMitarbeiter.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.dgvMitarbeiter.EvrovanDGVStyle = True
         Me.dgvMitarbeiter.TabIndex = 0
         '
@@ -582,7 +582,7 @@ Partial Class ZeitErfArbeitszeiten
         Me.dgvIntervall.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn9)
         Me.dgvIntervall.EvrovanDGVEditColumns = Nothing
         Me.dgvIntervall.EvrovanDGVRegistryKey = "EvrovanForm_dgvIntervall"
-        Me.dgvIntervall.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SedSelectionChangedAndColumnChanged
+        Me.dgvIntervall.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.dgvIntervall.EvrovanDGVStyle = True
         Me.dgvIntervall.TabIndex = 1
         '
@@ -670,7 +670,7 @@ Partial Class ZeitErfArbeitszeiten
         Me.BtnWIBearb.Location = New System.Drawing.Point(3, 620)
         Me.BtnWIBearb.Name = "BtnWIBearb"
         Me.BtnWIBearb.Size = New System.Drawing.Size(105, 32)
-        Me.BtnWIBearb.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.BtnWIBearb.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.BtnWIBearb.EvrovanClickOnEnter = False
         Me.BtnWIBearb.EvrovanImageKey = Nothing
         Me.BtnWIBearb.TabIndex = 146
@@ -698,7 +698,7 @@ Partial Class ZeitErfArbeitszeiten
         Me.BtnWiAbbr.Location = New System.Drawing.Point(114, 620)
         Me.BtnWiAbbr.Name = "BtnWiAbbr"
         Me.BtnWiAbbr.Size = New System.Drawing.Size(105, 32)
-        Me.BtnWiAbbr.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.BtnWiAbbr.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.BtnWiAbbr.EvrovanClickOnEnter = False
         Me.BtnWiAbbr.EvrovanImageKey = Nothing
         Me.BtnWiAbbr.TabIndex = 147
@@ -736,7 +736,7 @@ Partial Class ZeitErfArbeitszeiten
         Me.EvrovanSplitContainer5.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer5.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer5.EvrovanSCSplitterRegistryKey = Nothing
-        Me.EvrovanSplitContainer5.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.none
+        Me.EvrovanSplitContainer5.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.EvrovanSplitContainer5.TabIndex = 0
         '
         'EvrovanSplitContainer6
@@ -757,7 +757,7 @@ Partial Class ZeitErfArbeitszeiten
         Me.EvrovanSplitContainer6.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer6.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer6.EvrovanSCSplitterRegistryKey = Nothing
-        Me.EvrovanSplitContainer6.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.none
+        Me.EvrovanSplitContainer6.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.EvrovanSplitContainer6.TabIndex = 0
         '
         'sgbMitarbeiterTA
@@ -806,7 +806,7 @@ Partial Class ZeitErfArbeitszeiten
         Me.sdgvMAInter.EvrovanDGVColsNotInvisible = Nothing
         Me.sdgvMAInter.EvrovanDGVEditColumns = Nothing
         Me.sdgvMAInter.EvrovanDGVRegistryKey = ""
-        Me.sdgvMAInter.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.FormLoadWithoutEvents
+        Me.sdgvMAInter.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.sdgvMAInter.EvrovanDGVStyle = True
         Me.sdgvMAInter.TabIndex = 3
         '
@@ -891,7 +891,7 @@ Partial Class ZeitErfArbeitszeiten
         Me.dgvTagesInterv.EvrovanDGVColsNotInvisible = Nothing
         Me.dgvTagesInterv.EvrovanDGVEditColumns = Nothing
         Me.dgvTagesInterv.EvrovanDGVRegistryKey = "EvrovanForm_dgvIntervall"
-        Me.dgvTagesInterv.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.none
+        Me.dgvTagesInterv.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.dgvTagesInterv.EvrovanDGVStyle = True
         Me.dgvTagesInterv.TabIndex = 3
         '
@@ -991,7 +991,7 @@ Partial Class ZeitErfArbeitszeiten
         Me.BtnTIAbbr.Location = New System.Drawing.Point(114, 594)
         Me.BtnTIAbbr.Name = "BtnTIAbbr"
         Me.BtnTIAbbr.Size = New System.Drawing.Size(105, 32)
-        Me.BtnTIAbbr.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.BtnTIAbbr.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.BtnTIAbbr.EvrovanClickOnEnter = False
         Me.BtnTIAbbr.EvrovanImageKey = Nothing
         Me.BtnTIAbbr.TabIndex = 151
@@ -1007,7 +1007,7 @@ Partial Class ZeitErfArbeitszeiten
         Me.BtnTIBearb.Location = New System.Drawing.Point(3, 594)
         Me.BtnTIBearb.Name = "BtnTIBearb"
         Me.BtnTIBearb.Size = New System.Drawing.Size(105, 32)
-        Me.BtnTIBearb.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.BtnTIBearb.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.BtnTIBearb.EvrovanClickOnEnter = False
         Me.BtnTIBearb.EvrovanImageKey = Nothing
         Me.BtnTIBearb.TabIndex = 150
@@ -1027,9 +1027,9 @@ Partial Class ZeitErfArbeitszeiten
         Me.EvrovanFormAutoBackColorEnabled = False
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = -46
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfArbeitszeiten
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfEinstellungen
         Me.EvrovanFormTabWithEnterEnabled = True
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.none
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.TabControl1.ResumeLayout(False)
         Me.TabPage1.ResumeLayout(False)
         Me.EvrovanSplitContainer1.Panel1.ResumeLayout(False)

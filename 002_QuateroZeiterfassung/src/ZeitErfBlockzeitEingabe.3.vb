@@ -28,7 +28,6 @@ Partial Public Class ZeitErfBlockzeitEingabe
     Dim dtStdVon As DateTime = UtilDate.NZ("01.01.1900 07:00") 'Bezugsdatum für die Zeitpositionen
     Dim dtstdBis As DateTime = UtilDate.NZ("01.01.1900 16:45") 'Bezugsdatum für die Zeitpositionen
 
-    Public Property BuchungMitarbeiter As Boolean = True
 
 #Region "ComboBoxDataAdapter"
 
@@ -96,7 +95,7 @@ Partial Public Class ZeitErfBlockzeitEingabe
 
         ' The logged-in personnel number is preselected only if it exists as an employee address.
         ' Value and text are both set to the number.
-        If Adresse.Exists(m_ZeitErfMain.PersonalNr, AdrGruppe.Mitarbeiter) Then
+        If Adresse.Exists(m_ZeitErfMain.PersonalNr, AdrGruppe.Personal) Then
             Me.cmbMitarbeiter.EvrovanJITSelectedValue = m_ZeitErfMain.PersonalNr
             Me.cmbMitarbeiter.EvrovanJITSelectedText = m_ZeitErfMain.PersonalNr
         End If

@@ -17,7 +17,7 @@ Partial Public Class ZeitErfBlockzeitEingabe
     Private Sub cmdBuchen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBuchen.Click
 
         ' Eine Blockzeit wird gebucht
-        If ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.ZFCmdBuchen, True) = False Then Return
+        If ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.ArbeitszeitenErfassen, True) = False Then Return
 
         ' Times are carried on the 30.12.1899 base date so only the time part counts. These
         ' defaults stay in use only when the configuration is Arbeitsstunden, because the times
@@ -92,7 +92,7 @@ Partial Public Class ZeitErfBlockzeitEingabe
                         If Not IsDate(txtDatumVon.Text) And Not IsDate(txtDatumBis.Text) Then
                             If cmbTyp.SelectedIndex <> 3 Then
                                 ' kein Datum angegeben
-                                EvrovanMsgBox.Show("Sie müssen eine Zeitspanne angeben.", EvrovanMsgBoxStyle.OkOnly, "!!! INFO !!!")
+                                EvrovanMsgBox.Show("Sie müssen eine Zeitspanne angeben.", EvrovanMsgBoxStyle.ButtonOKOnly, "!!! INFO !!!")
                             End If
                         End If
                     End If
@@ -178,7 +178,7 @@ Partial Public Class ZeitErfBlockzeitEingabe
                                             "Von: " & txtVon.Text & " Uhr       Bis: " & txtBis.Text + _
                                             vbCrLf + vbCrLf + _
                                             "Sie überschneidet sich mit folgender bereits gebuchten Zeit:" + vbCrLf + vbCrLf + _
-                                            "Von: " & vonZeit.ToString("HH:mm") & "Uhr      Bis: " & bisZeit.ToString("HH:mm"), EvrovanMsgBoxStyle.OkOnly + EvrovanMsgBoxStyle.Exclamation, "Hinweis")
+                                            "Von: " & vonZeit.ToString("HH:mm") & "Uhr      Bis: " & bisZeit.ToString("HH:mm"), EvrovanMsgBoxStyle.ButtonOKOnly + EvrovanMsgBoxStyle.PictureExclamation, "Hinweis")
 
                             Return
 
@@ -196,7 +196,7 @@ Partial Public Class ZeitErfBlockzeitEingabe
                             EvrovanMsgBox.Show("Die folgende Zeit kann nicht gebucht werden:" & vbCrLf & vbCrLf &
                                             "Von: " & txtVon.Text & " Uhr       Bis: " & txtBis.Text + _
                                             vbCrLf + vbCrLf + _
-                                            "Sie überschneidet sich mit folgender bereits gebuchten Zeit:" + vbCrLf & zeitenText, EvrovanMsgBoxStyle.OkOnly + EvrovanMsgBoxStyle.Exclamation, "Hinweis")
+                                            "Sie überschneidet sich mit folgender bereits gebuchten Zeit:" + vbCrLf & zeitenText, EvrovanMsgBoxStyle.ButtonOKOnly + EvrovanMsgBoxStyle.PictureExclamation, "Hinweis")
 
                             Return
                         End If
@@ -225,7 +225,7 @@ Partial Public Class ZeitErfBlockzeitEingabe
 
                     ' The license is checked only against the start date of the range.
                     If Not Pruefen_AnzahlMitarbeiter(arMitarbeiter, CDate(Von), m_ZeitErfMain.LizenzAnz) Then
-                        EvrovanMsgBox.Show("Mehr Mitarbeiter als die Lizenz erlaubt!", EvrovanMsgBoxStyle.OkOnly, "Lizenzüberschreitung")
+                        EvrovanMsgBox.Show("Mehr Mitarbeiter als die Lizenz erlaubt!", EvrovanMsgBoxStyle.ButtonOKOnly, "Lizenzüberschreitung")
 
                         Exit Sub
                     End If
@@ -260,9 +260,9 @@ Partial Public Class ZeitErfBlockzeitEingabe
                         If ZeitErfConnect.SqlConnector.DCount("ID", "ZF_Personal_Ausloese", "ID = " & intSatzID) > 0 Then
                             Dim msg = EvrovanMsgBox.Show("Sie möchten einen bereits bestehenden Datensatz ändern." &
                                                       "Die Eingabedaten dieser Änderung werden keiner weiteren Prüfung unterzogen.",
-                                                      EvrovanMsgBoxStyle.YesNo, "Speichern", "Nicht speichern", "Hinweis")
+                                                      EvrovanMsgBoxStyle.ButtonYesNo, "Speichern", "Nicht speichern", "Hinweis")
                             ' No?
-                            If msg = EvrovanMsgBoxResult.No Then
+                            If msg = EvrovanMsgBoxResult.EvrovanNo Then
                                 Exit Sub
                             End If
                         Else
@@ -272,9 +272,9 @@ Partial Public Class ZeitErfBlockzeitEingabe
                         If ZeitErfConnect.SqlConnector.DCount("SatzID", "ZF_Personal_Zeiten", "SatzID = " & intSatzID) > 0 Then
                             Dim msg = EvrovanMsgBox.Show("Sie möchten einen bereits bestehenden Datensatz ändern." &
                                                       "Die Eingabedaten dieser Änderung werden keiner weiteren Prüfung unterzogen.",
-                                                      EvrovanMsgBoxStyle.YesNo, "Speichern", "Nicht speichern", "Hinweis")
+                                                      EvrovanMsgBoxStyle.ButtonYesNo, "Speichern", "Nicht speichern", "Hinweis")
                             ' No?
-                            If msg = EvrovanMsgBoxResult.No Then
+                            If msg = EvrovanMsgBoxResult.EvrovanNo Then
                                 Exit Sub
                             End If
                         Else
@@ -290,7 +290,7 @@ Partial Public Class ZeitErfBlockzeitEingabe
                         ' into a later closed month is judged by its first month.
                         Dim vgCount As Integer = UtilInt.NZ(ZeitErfConnect.SqlConnector.DCount("ID", "ZeitErf_Monatsabschluß", "AdrNr = " & AdrNr & " AND Monat = '" & EvrovanCalendar.GetDatumsStringMonat(CDate(Von)) & "'"), 0)
                         If vgCount > 0 Then
-                            EvrovanMsgBox.Show("Der Buchungssatz kann nicht geändert werden, da bereits ein Monatsabschluss für diesen Mitarbeiter und diesen Monat durchgefuhrt wurde", EvrovanMsgBoxStyle.OkOnly + EvrovanMsgBoxStyle.Critical, "", "", "ZeiterfBuchungenEingabe", "MonatsabschlVorha", "Monat abgeschlossen")
+                            EvrovanMsgBox.Show("Der Buchungssatz kann nicht geändert werden, da bereits ein Monatsabschluss für diesen Mitarbeiter und diesen Monat durchgefuhrt wurde", EvrovanMsgBoxStyle.ButtonOKOnly + EvrovanMsgBoxStyle.PictureCritical, "", "", "ZeiterfBuchungenEingabe", "MonatsabschlVorha", "Monat abgeschlossen")
                             Exit Sub
                         End If
                     End If
@@ -345,10 +345,10 @@ Partial Public Class ZeitErfBlockzeitEingabe
                     ' True makes the next input start as a copy of this one.
                     neuAnlegen(True, nextSingleBooking)
                 Else
-                    EvrovanMsgBox.Show("Sie müssen ein Datum angeben", EvrovanMsgBoxStyle.OkOnly, "!!! INFO !!!")
+                    EvrovanMsgBox.Show("Sie müssen ein Datum angeben", EvrovanMsgBoxStyle.ButtonOKOnly, "!!! INFO !!!")
                 End If
             Else
-                EvrovanMsgBox.Show("Es muss ein Mitarbeiter angegeben werden", EvrovanMsgBoxStyle.OkOnly, "!!! INFO !!!")
+                EvrovanMsgBox.Show("Es muss ein Mitarbeiter angegeben werden", EvrovanMsgBoxStyle.ButtonOKOnly, "!!! INFO !!!")
             End If
 
         Catch ex As Exception

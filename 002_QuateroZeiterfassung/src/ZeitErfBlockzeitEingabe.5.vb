@@ -466,7 +466,7 @@ Partial Public Class ZeitErfBlockzeitEingabe
     End Sub
 
     Private Sub MitarbeiterSuchen()
-        Dim adrMitarbeiter As Adresse = Quatero.Adressen.Allgemein.Adresse.Suchen(AdrGruppe.Mitarbeiter)
+        Dim adrMitarbeiter As Adresse = Quatero.Adressen.Allgemein.Adresse.Suchen(AdrGruppe.Personal)
         If IsNothing(adrMitarbeiter) Then Exit Sub
         cmbMitarbeiter.EvrovanJITSelectedValue = adrMitarbeiter.Nummer
         cmbMitarbeiter.EvrovanJITSelectedText = adrMitarbeiter.Nummer

@@ -333,7 +333,7 @@ Partial Public Class ZeitErfBlockzeitEingabe
         ' completes.
         Try
             If Not UtilString.IsStringLeer(txtDatumVon.Text) Then
-                frmParent.LoadSollist(Me.cmbMitarbeiter.EvrovanJITSelectedText, AdrGruppe.Mitarbeiter, getDatum)
+                frmParent.LoadSollist(Me.cmbMitarbeiter.EvrovanJITSelectedText, AdrGruppe.Personal, getDatum)
             End If
         Catch ex As Exception
         End Try
@@ -448,9 +448,6 @@ Partial Public Class ZeitErfBlockzeitEingabe
     Private Sub txtDatumBis_Leave(sender As Object, e As System.EventArgs) Handles txtDatumBis.Leave
         txtDatumBis.Text = UtilString.FormatAsDate(txtDatumBis.Text, Date.Now, True, False)
     End Sub
-    Private Property cmbProjClick As DateTime
-    Private Property cmbMitarbeiterClick As DateTime
-    Private Property DblClickTime As TimeSpan
     ''' <summary>
     ''' Handles the single Click and treats two left clicks within DblClickTime as a double click.
     ''' </summary>
@@ -508,7 +505,7 @@ Partial Public Class ZeitErfBlockzeitEingabe
     Private Sub ZeitErfBlockzeitEingabe_Leave(sender As Object, e As System.EventArgs) Handles Me.Leave
         ' The global personnel number is only overwritten when the selected value exists as an
         ' employee address.
-        If Adressen.Allgemein.Adresse.Exists(Me.cmbMitarbeiter.EvrovanJITSelectedValue, AdrGruppe.Mitarbeiter) Then
+        If Adressen.Allgemein.Adresse.Exists(Me.cmbMitarbeiter.EvrovanJITSelectedValue, AdrGruppe.Personal) Then
             ' Personalnummer als memvar in globalen Pblock
             m_ZeitErfMain.PersonalNr = Me.cmbMitarbeiter.EvrovanJITSelectedValue
         End If

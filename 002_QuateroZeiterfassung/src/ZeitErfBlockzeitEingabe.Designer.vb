@@ -118,7 +118,7 @@ Partial Class ZeitErfBlockzeitEingabe
         Me.EvrovanButton2.Location = New System.Drawing.Point(279, 96)
         Me.EvrovanButton2.Name = "EvrovanButton2"
         Me.EvrovanButton2.Size = New System.Drawing.Size(26, 22)
-        Me.EvrovanButton2.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.EvrovanButton2.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.EvrovanButton2.EvrovanClickOnEnter = False
         Me.EvrovanButton2.EvrovanImageKey = "Kalender"
         Me.EvrovanButton2.TabIndex = 36
@@ -131,7 +131,7 @@ Partial Class ZeitErfBlockzeitEingabe
         Me.EvrovanButton1.Location = New System.Drawing.Point(279, 70)
         Me.EvrovanButton1.Name = "EvrovanButton1"
         Me.EvrovanButton1.Size = New System.Drawing.Size(26, 22)
-        Me.EvrovanButton1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.EvrovanButton1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.EvrovanButton1.EvrovanClickOnEnter = False
         Me.EvrovanButton1.EvrovanImageKey = "Kalender"
         Me.EvrovanButton1.TabIndex = 34
@@ -262,7 +262,7 @@ Partial Class ZeitErfBlockzeitEingabe
         Me.txtTag.EvrovanDataBoundProzentBox = False
         Me.txtTag.EvrovanFormatEnabled = False
         Me.txtTag.EvrovanFormatString = "#,##0.00"
-        Me.txtTag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtTag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtTag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtTag.EvrovanOnFocusTextSelected = False
         Me.txtTag.EvrovanProzentAusgabeAktivieren = False
@@ -310,7 +310,7 @@ Partial Class ZeitErfBlockzeitEingabe
         Me.btnNeuAnlegen.Location = New System.Drawing.Point(6, 136)
         Me.btnNeuAnlegen.Name = "btnNeuAnlegen"
         Me.btnNeuAnlegen.Size = New System.Drawing.Size(26, 24)
-        Me.btnNeuAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnNeuAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnNeuAnlegen.EvrovanClickOnEnter = False
         Me.btnNeuAnlegen.EvrovanImageKey = "Plus"
         Me.btnNeuAnlegen.TabIndex = 0
@@ -353,7 +353,7 @@ Partial Class ZeitErfBlockzeitEingabe
         Me.cmdBuchen.Location = New System.Drawing.Point(932, 127)
         Me.cmdBuchen.Name = "cmdBuchen"
         Me.cmdBuchen.Size = New System.Drawing.Size(105, 32)
-        Me.cmdBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+        Me.cmdBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.cmdBuchen.EvrovanClickOnEnter = False
         Me.cmdBuchen.EvrovanImageKey = Nothing
         Me.cmdBuchen.TabIndex = 16
@@ -403,7 +403,7 @@ Partial Class ZeitErfBlockzeitEingabe
         Me.txtBemerkung.EvrovanDataBoundProzentBox = False
         Me.txtBemerkung.EvrovanFormatEnabled = False
         Me.txtBemerkung.EvrovanFormatString = "#,##0.00"
-        Me.txtBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBemerkung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBemerkung.EvrovanOnFocusTextSelected = False
         Me.txtBemerkung.EvrovanProzentAusgabeAktivieren = False
@@ -420,7 +420,7 @@ Partial Class ZeitErfBlockzeitEingabe
         Me.txtMulti.EvrovanDataBoundProzentBox = False
         Me.txtMulti.EvrovanFormatEnabled = False
         Me.txtMulti.EvrovanFormatString = "#,##0.00"
-        Me.txtMulti.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtMulti.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMulti.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMulti.EvrovanOnFocusTextSelected = False
         Me.txtMulti.EvrovanProzentAusgabeAktivieren = False
@@ -437,7 +437,7 @@ Partial Class ZeitErfBlockzeitEingabe
         Me.txtLohn.EvrovanDataBoundProzentBox = False
         Me.txtLohn.EvrovanFormatEnabled = False
         Me.txtLohn.EvrovanFormatString = "#,##0.00"
-        Me.txtLohn.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtLohn.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtLohn.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtLohn.EvrovanOnFocusTextSelected = False
         Me.txtLohn.EvrovanProzentAusgabeAktivieren = False
@@ -495,7 +495,7 @@ Partial Class ZeitErfBlockzeitEingabe
         Me.txtStunden.EvrovanDataBoundProzentBox = False
         Me.txtStunden.EvrovanFormatEnabled = False
         Me.txtStunden.EvrovanFormatString = "#,##0.00"
-        Me.txtStunden.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtStunden.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtStunden.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtStunden.EvrovanOnFocusTextSelected = False
         Me.txtStunden.EvrovanProzentAusgabeAktivieren = False
@@ -512,7 +512,7 @@ Partial Class ZeitErfBlockzeitEingabe
         Me.txtPause.EvrovanDataBoundProzentBox = False
         Me.txtPause.EvrovanFormatEnabled = False
         Me.txtPause.EvrovanFormatString = "#,##0.00"
-        Me.txtPause.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtPause.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtPause.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtPause.EvrovanOnFocusTextSelected = False
         Me.txtPause.EvrovanProzentAusgabeAktivieren = False
@@ -529,7 +529,7 @@ Partial Class ZeitErfBlockzeitEingabe
         Me.txtBis.EvrovanDataBoundProzentBox = False
         Me.txtBis.EvrovanFormatEnabled = True
         Me.txtBis.EvrovanFormatString = "HH:mm"
-        Me.txtBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.UserDefined
+        Me.txtBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBis.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBis.EvrovanOnFocusTextSelected = False
         Me.txtBis.EvrovanProzentAusgabeAktivieren = False
@@ -546,7 +546,7 @@ Partial Class ZeitErfBlockzeitEingabe
         Me.txtVon.EvrovanDataBoundProzentBox = False
         Me.txtVon.EvrovanFormatEnabled = True
         Me.txtVon.EvrovanFormatString = "HH:MM"
-        Me.txtVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.UserDefined
+        Me.txtVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtVon.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVon.EvrovanOnFocusTextSelected = False
         Me.txtVon.EvrovanProzentAusgabeAktivieren = False

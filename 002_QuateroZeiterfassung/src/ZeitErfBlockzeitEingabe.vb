@@ -75,9 +75,9 @@ Partial Public Class ZeitErfBlockzeitEingabe
     Dim m_ZeitErfMain As ZeitErfMain
 
     ''' <summary>
-    ''' Defaults to False until a caller sets it.
+    ''' Defaults to True until a caller sets it.
     ''' </summary>
-    Public Property BuchungMitarbeiter As Boolean
+    Public Property BuchungMitarbeiter As Boolean = True
 
     ''' <summary>
     ''' These tables are Nothing until assigned, so reading them earlier fails.

@@ -94,7 +94,7 @@ Partial Class ZeitErfBlockzeitSollAlsIstOderStunden
         Me.btnOK.Location = New System.Drawing.Point(15, 136)
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(105, 32)
-        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Groß
+        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnOK.EvrovanClickOnEnter = False
         Me.btnOK.EvrovanImageKey = "OK"
         Me.btnOK.TabIndex = 6

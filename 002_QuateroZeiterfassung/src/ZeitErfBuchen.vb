@@ -577,7 +577,7 @@ Public Class ZeitErfBuchen
     Private Sub EndBuchenE(ByVal dtSatzID As DataTable)
         If blnNachrichtAnz Then
             blnNachrichtAnz = False
-            Call EvrovanMsgBox.Show("Buchen erfolgreich ausgeführt.", EvrovanMsgBoxStyle.OkOnly, "", "", "ZeiterfBuchEing", "BuchungErfolgreich", "Buchen erfolgreich!")
+            Call EvrovanMsgBox.Show("Buchen erfolgreich ausgeführt.", EvrovanMsgBoxStyle.ButtonOKOnly, "", "", "ZeiterfBuchEing", "BuchungErfolgreich", "Buchen erfolgreich!")
         End If
 
         Dim buchclass As New ZeitErfBuchenClass
@@ -595,7 +595,7 @@ Public Class ZeitErfBuchen
     ''' Nothing. The message flag is left unchanged here.
     ''' </summary>
     Private Sub EndBuchenEr()
-        Call EvrovanMsgBox.Show("Buchen mit Fehler beendet", EvrovanMsgBoxStyle.OkOnly, "", "", "ZeiterfBuchEing", "BuchungFehler", "Buchen erfolgreich!")
+        Call EvrovanMsgBox.Show("Buchen mit Fehler beendet", EvrovanMsgBoxStyle.ButtonOKOnly, "", "", "ZeiterfBuchEing", "BuchungFehler", "Buchen erfolgreich!")
         If Not IsNothing(Main) Then
             Main.refreshafterBuchen(Nothing)
         End If

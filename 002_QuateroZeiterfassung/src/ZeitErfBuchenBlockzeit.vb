@@ -124,7 +124,7 @@ Public Class ZeitErfBuchenBlockzeit
          ' The closing is only looked up when the overtime span starts before DatumVon or ends
          ' after DatumBis. A span that lies fully inside the booking range skips the check.
          If dtstdVon.CompareTo(dt) < 0 Or dtstdBis.CompareTo(dtBis) > 0 Then
-            Dim gn As String = getVormonat(UtilDate.NZ(DatumVon))
+            Dim gn As String = ZeitErfAllgemein.getVormonat(UtilDate.NZ(DatumVon))
             Dim strlstW As String = "AdrGrp = " & MitarbeiterGruppe & " AND AdrNr = " & MitarbeiterNr & " AND Monat='" & gn & "'"
             Dim intlstW As Integer = UtilInt.NZ(SqlConnector.DCount("ID", "ZeitErf_Monatsabschluß", strlstW))
             If intlstW <= 0 Then
@@ -134,7 +134,7 @@ Public Class ZeitErfBuchenBlockzeit
             ' A second month key is checked when the range runs into a later month. Only the month
             ' numbers are compared; the years are not.
             If dt.Month < dtBis.Month Then
-               gn = getVormonat(UtilDate.NZ(DatumBis))
+               gn = ZeitErfAllgemein.getVormonat(UtilDate.NZ(DatumBis))
                strlstW = "AdrGrp = " & MitarbeiterGruppe & " AND AdrNr = " & MitarbeiterNr & " AND Monat='" & gn & "'"
                intlstW = UtilInt.NZ(SqlConnector.DCount("ID", "ZeitErf_Monatsabschluß", strlstW))
                If intlstW <= 0 Then
@@ -180,7 +180,7 @@ Public Class ZeitErfBuchenBlockzeit
       'Klassendaten ueberprüfen  
       If DatumVon <> Nothing And DatumBis <> Nothing And intKolonneID <> Nothing And Von <> Nothing And Bis <> Nothing Then
          'Arbeitszeitmodell bestimmen
-         AZModell = getArbeitszeitmodell(CInt(GetMonteurnummerByKollonenid(intKolonneID)), CDate(DatumVon))
+         AZModell = getArbeitszeitmodell(CInt(ZeitErfAllgemein.GetMonteurnummerByKollonenid(intKolonneID)), CDate(DatumVon))
          If AZModell = -99 Then
             Exit Sub
          End If
@@ -530,7 +530,7 @@ Public Class ZeitErfBuchenBlockzeit
       ' showing it. Setting blnNachrichtAnz to False beforehand suppresses it entirely.
       If blnNachrichtAnz Then
          blnNachrichtAnz = False
-         EvrovanMsgBox.Show("Buchen erfolgreich ausgeführt.", EvrovanMsgBoxStyle.OkOnly, "", "", "ZeiterfBuchBlockzeitEing", "BuchungErfolgreich", "Buchen erfolgreich!")
+         EvrovanMsgBox.Show("Buchen erfolgreich ausgeführt.", EvrovanMsgBoxStyle.ButtonOKOnly, "", "", "ZeiterfBuchBlockzeitEing", "BuchungErfolgreich", "Buchen erfolgreich!")
       End If
       ' NachBuchen gets this object and the procedure's result rows.
       Dim tbk = New ZeitErfBuchenClass
@@ -546,7 +546,7 @@ Public Class ZeitErfBuchenBlockzeit
    Private Sub EndBuchenEr()
       ZeitErfConnect.DropTempTable("tmpFeiertageBlockBuchen")
       ' No exception details reach the user; only the fixed message is shown.
-      EvrovanMsgBox.Show("Buchen mit Fehler beendet", EvrovanMsgBoxStyle.OkOnly, "", "", "ZeiterfBuchBlockzeitEing", "BuchungFehler", "Buchen erfolgreich!")
+      EvrovanMsgBox.Show("Buchen mit Fehler beendet", EvrovanMsgBoxStyle.ButtonOKOnly, "", "", "ZeiterfBuchBlockzeitEing", "BuchungFehler", "Buchen erfolgreich!")
       Main.refreshafterBuchen()
    End Sub
 

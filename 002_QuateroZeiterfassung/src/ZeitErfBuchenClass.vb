@@ -99,7 +99,13 @@ Public Class ZeitErfBuchenClass
     AusstattungsAdrNummer = mAusstattungAdrNr
 
     Kostenüberwachung(dtSatzIDs, mMsgBoxAnz)
-    Return KalkulierteZeitHinweis(False)
+    Dim hinweis As clsZeitErfBuchenVorgangZeitenHinweis = KalkulierteZeitHinweis(False)
+    If hinweis IsNot Nothing Then
+      Dim dtZeit As New DataTable
+      dtZeit.Columns.Add("Datum", GetType(Date)) : dtZeit.Columns.Add("Art") : dtZeit.Columns.Add("VorgangsNummer") : dtZeit.Columns.Add("KST")
+      hinweis.ZeitRow = dtZeit.Rows.Add(mDatum, mVorgangsart, mVorgangsNr, mKST)
+    End If
+    Return hinweis
     'hier Neue hinweise und Berechnungen ggf. erstellen
   End Function
 
@@ -340,7 +346,7 @@ Public Class ZeitErfBuchenClass
       End If
     Catch ex As Exception
       ' Any error is only written to the program log. The caller gets no signal.
-      ProgLog.Anlegen(ProgLog.EvrovanModul.ZEF, "NachBuchen: " & ex.Message & "; " & ex.StackTrace, ProgLog.Wichtigkeit.Fehler)
+      ProgLog.Anlegen(ProgLog.EvrovanModul.ZeitErf, "NachBuchen: " & ex.Message & "; " & ex.StackTrace, ProgLog.Wichtigkeit.kritisch)
     End Try
   End Sub
 
@@ -448,7 +454,7 @@ Public Class ZeitErfBuchenClass
     Try
       Dim objClsProjektauftrag As New clsProjektauftrag(AuftragNr)
       ' Calculated hours come only from positions with status Abrechnen.
-      Dim KolPositionen = DirectCast(objClsProjektauftrag.PositionenZuStatus(Quatero.Projektauftrag.Statusnummer.Abrechnen, , False), clsPositionCollection)
+      Dim KolPositionen = DirectCast(objClsProjektauftrag.PositionenZuStatus(Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.StatusAuftragBestätigung, "", False), clsPositionCollection)
       Return UtilDouble.Convert(KolPositionen.Gesamtkalkulation.KalkDetails.LohnStundenPlusLohnMinuten, 0)
     Catch ex As Exception
       Return 0

@@ -80,7 +80,7 @@ Partial Public Class ZeitErfBuchenVorgaengeZeitenHinweise
         Me.GridHinweise.EvrovanDGVEditColumns = Nothing
         Me.GridHinweise.EvrovanDGVFlackerfreiZeichnen = True
         Me.GridHinweise.EvrovanDGVRegistryKey = ""
-        Me.GridHinweise.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Fixed
+        Me.GridHinweise.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.GridHinweise.EvrovanDGVStyle = True
         Me.GridHinweise.TabIndex = 8
         '

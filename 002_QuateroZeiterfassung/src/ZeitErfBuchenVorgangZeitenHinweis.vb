@@ -39,4 +39,6 @@ Public Class clsZeitErfBuchenVorgangZeitenHinweis
     Public Property VorgangsNr As String
     Public Property KalkZeit As Double
     Public Property BisGebZeit As Double
+    ''' <summary>The booked time the hint belongs to (Datum, Art, VorgangsNummer, KST).</summary>
+    Public Property ZeitRow As DataRow
 End Class

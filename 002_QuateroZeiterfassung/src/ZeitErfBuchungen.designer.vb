@@ -56,7 +56,7 @@ Partial Class ZeitErfBuchungen
         Me.SplitMain.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.SplitMain.EvrovanSCPanel2MinSize = 25
         Me.SplitMain.EvrovanSCSplitterRegistryKey = "ZeitErfDatSplitter"
-        Me.SplitMain.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.IgnoreSaveError
+        Me.SplitMain.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.SplitMain.EvrovanSplitterLineEnabled = True
         Me.SplitMain.TabIndex = 0
         '
@@ -80,7 +80,7 @@ Partial Class ZeitErfBuchungen
         Me.SplitLinks.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.SplitLinks.EvrovanSCPanel2MinSize = 25
         Me.SplitLinks.EvrovanSCSplitterRegistryKey = Nothing
-        Me.SplitLinks.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.DoNotSave
+        Me.SplitLinks.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.SplitLinks.TabIndex = 0
         '
         'HolderSollIst
@@ -154,7 +154,7 @@ Partial Class ZeitErfBuchungen
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
         Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfBuchungen
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.IgnoreErrors
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.Tag = "ZeitErfBuchungen"
         Me.Text = "Zeiterfassung - Version vom 27.04.2012"
         Me.SplitMain.Panel1.ResumeLayout(False)

@@ -191,7 +191,7 @@ Partial Class ZeitErfBuchungenDaten
         Me.GridBuchungen.EvrovanDGVEnableFilter = True
         Me.GridBuchungen.EvrovanDGVFlackerfreiZeichnen = True
         Me.GridBuchungen.EvrovanDGVRegistryKey = "EvrovanForm_GridBuchungen"
-        Me.GridBuchungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.AliKonto
+        Me.GridBuchungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.GridBuchungen.EvrovanDGVStyle = True
         Me.GridBuchungen.TabIndex = 0
         '

@@ -227,7 +227,10 @@ Public Class ZeitErfBuchungenDaten
             GridBuchungen.DataSource = BSDaten
             ' Column filters set in the grid belong to the previous data, so they are removed
             ' after each reload.
-            evrovanDataGridFilterFeld.RemoveFilter(GridBuchungen)
+            For Each col As DataGridViewColumn In GridBuchungen.Columns
+                Dim filterFeld = TryCast(col.HeaderCell, evrovanDataGridFilterFeld)
+                If filterFeld IsNot Nothing AndAlso filterFeld.Filter <> "" Then filterFeld.FilterSetzen("")
+            Next
         Catch ex As Exception
             MsgBox(ex.Message & ": " & ex.StackTrace)
         End Try
@@ -253,14 +256,14 @@ Public Class ZeitErfBuchungenDaten
 
             'Aufgreifen der ImportWarteFeld-Eigenschaften:
             objWaitDialog.AnzeigeText = "Lade Buchungsdaten ... "
-            objWaitDialog.Picture = Velbefen.ImExportWarteFeld.ImExportGif.Buchungen
+            objWaitDialog.Picture = Velbefen.ImExportWarteFeld.ImExportGif.Status
             Call objWaitDialog.Show()
             ' Lets the wait dialog paint before the worker starts.
             Application.DoEvents()
         Else
             'Aufgreifen der ImportWarteFeld-Eigenschaften:
             objWaitDialog.AnzeigeText = "Lade Buchungsdaten ... "
-            objWaitDialog.Picture = Velbefen.ImExportWarteFeld.ImExportGif.Buchungen
+            objWaitDialog.Picture = Velbefen.ImExportWarteFeld.ImExportGif.Status
             Application.DoEvents()
         End If
         'Bis zu diesem Zeitpunkt sollte das Progressdialog geöffnet worden sein.
@@ -417,7 +420,7 @@ Public Class ZeitErfBuchungenDaten
                 Dim intAnzahlMAbschl As Integer = UtilInt.NZ(ZeitErfConnect.SqlConnector.DCount("ID", "ZeitErf_Monatsabschluß", "AdrNr = " & GridBuchungen.SelectedRows(0).Cells("AdrNummer").Value & " AND Monat = '" & EvrovanCalendar.GetDatumsStringMonat(CDate(GridBuchungen.SelectedRows(0).Cells("Datum").Value)) & "'"), 0)
                 If intAnzahlMAbschl > 0 Then
                     'Löschen mit Vorsicht
-                    EvrovanMsgBox.Show("Der Buchungssatz kann nicht gelöscht werden, da bereits ein Monatsabschluss für diesen Mitarbeiter und diesen Monat durchgeführt wurde", EvrovanMsgBoxStyle.Exclamation, "", "", "ZeiterfBuchungenEingabe", "MonatsabschlVorha", "Monat abgeschlossen")
+                    EvrovanMsgBox.Show("Der Buchungssatz kann nicht gelöscht werden, da bereits ein Monatsabschluss für diesen Mitarbeiter und diesen Monat durchgeführt wurde", EvrovanMsgBoxStyle.PictureExclamation, "", "", "ZeiterfBuchungenEingabe", "MonatsabschlVorha", "Monat abgeschlossen")
                     Exit Sub
                 End If
             End If
@@ -435,11 +438,11 @@ Public Class ZeitErfBuchungenDaten
                     strMeldung = "Der ausgewählte Datensatz wird gelöscht"
                 End If
 
-                Dim intrueckMeldung As EvrovanMsgBoxResult = EvrovanMsgBox.Show(strMeldung, EvrovanMsgBoxStyle.YesNoCancel, "löschen", "nicht löschen", "ZeitErfBuchungenDaten", "BuchungenLoeschen", strTitel)
+                Dim intrueckMeldung As EvrovanMsgBoxResult = EvrovanMsgBox.Show(strMeldung, EvrovanMsgBoxStyle.ButtonYesNo, "löschen", "nicht löschen", "ZeitErfBuchungenDaten", "BuchungenLoeschen", strTitel)
 
                 ' Declining reloads the grid. It leaves the parent's input fields unchanged, since
                 ' EingabeLeeren is not reached.
-                If intrueckMeldung = EvrovanMsgBoxResult.No Or intrueckMeldung = EvrovanMsgBoxResult.Cancel Then
+                If intrueckMeldung = EvrovanMsgBoxResult.EvrovanNo Or intrueckMeldung = EvrovanMsgBoxResult.EvrovanCancel Then
                     LoadBuchungen()
                     Exit Sub
                 End If
@@ -501,7 +504,7 @@ Public Class ZeitErfBuchungenDaten
 
                     End If
                     'ProgLog
-                    ProgLog.Anlegen(ProgLog.EvrovanModul.Zeiterfassung, "Zeit mit ID " & row.Cells("SatzID").Value & " gelöscht; Datum: " & UtilDate.Convert(row.Cells("Datum").Value).ToShortDateString, ProgLog.Wichtigkeit.Information)
+                    ProgLog.Anlegen(ProgLog.EvrovanModul.ZeitErf, "Zeit mit ID " & row.Cells("SatzID").Value & " gelöscht; Datum: " & UtilDate.Convert(row.Cells("Datum").Value).ToShortDateString, ProgLog.Wichtigkeit.unkritisch)
 
                 Next
             Catch ex As Exception
@@ -964,7 +967,7 @@ Public Class ZeitErfBuchungenDaten
                     Exit Sub
                 End If
                 Dim adr As New Adressen.Allgemein.Adresse
-                adr.Gruppe = Adressen.Allgemein.AdrGruppe.Mitarbeiter
+                adr.Gruppe = Adressen.Allgemein.AdrGruppe.Personal
                 If UtilString.Convert(row.Cells("Art").Value) = "P" Then
                     ' For Art P the address comes from Auftrag_Adr with AuftragStatus 0. Group 2
                     ' is used when such a row exists there, otherwise group 21.
@@ -1738,7 +1741,7 @@ Public Class ZeitErfBuchungenDaten
 
         'Aufgreifen der ImportWarteFeld-Eigenschaften:
         objWaitExcelDialog.AnzeigeText = "Daten werden exportiert ..."
-        objWaitExcelDialog.Picture = Velbefen.ImExportWarteFeld.ImExportGif.Buchungen
+        objWaitExcelDialog.Picture = Velbefen.ImExportWarteFeld.ImExportGif.Status
         Call objWaitExcelDialog.Show()
 
         'Bis zu diesem Zeitpunkt sollte das Progressdialog geöffnet worden sein.
@@ -1772,58 +1775,58 @@ Public Class ZeitErfBuchungenDaten
             Dim NameSpalte As New Quatero.Basis.ExcelConFeldFormat("SatzID")
             objZFBuchLstFmt.Add(NameSpalte)
 
-            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Art", , Quatero.Basis.Datentypen.UtilDatentyp.oText)
+            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Art", , Quatero.Basis.Datentypen.UtilDatentyp.TypString)
             objZFBuchLstFmt.Add(NameSpalte)
 
 
-            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("ProjektNr", , Quatero.Basis.Datentypen.UtilDatentyp.oText)
+            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("ProjektNr", , Quatero.Basis.Datentypen.UtilDatentyp.TypString)
             objZFBuchLstFmt.Add(NameSpalte)
             NameSpalte = New Quatero.Basis.ExcelConFeldFormat("AdrNummer")
             objZFBuchLstFmt.Add(NameSpalte)
 
 
 
-            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Mitarbeiter", , Quatero.Basis.Datentypen.UtilDatentyp.oText)
+            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Mitarbeiter", , Quatero.Basis.Datentypen.UtilDatentyp.TypString)
             objZFBuchLstFmt.Add(NameSpalte)
 
 
-            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Datum", "ddd dd.MM.yyyy", Quatero.Basis.Datentypen.UtilDatentyp.oDateClean)
+            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Datum", "ddd dd.MM.yyyy", Quatero.Basis.Datentypen.UtilDatentyp.TypDate)
             objZFBuchLstFmt.Add(NameSpalte)
-            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Zeit von", "HH:mm", Quatero.Basis.Datentypen.UtilDatentyp.oDateClean)
+            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Zeit von", "HH:mm", Quatero.Basis.Datentypen.UtilDatentyp.TypDate)
             objZFBuchLstFmt.Add(NameSpalte)
-            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Zeit bis", "HH:mm", Quatero.Basis.Datentypen.UtilDatentyp.oDateClean)
+            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Zeit bis", "HH:mm", Quatero.Basis.Datentypen.UtilDatentyp.TypDate)
             objZFBuchLstFmt.Add(NameSpalte)
-            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Pausen", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.oDecimal)
+            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Pausen", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.TypDecimal)
             objZFBuchLstFmt.Add(NameSpalte)
-            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Stunden", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.oDecimal)
+            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Stunden", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.TypDecimal)
             objZFBuchLstFmt.Add(NameSpalte)
-            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Multi", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.oDecimal)
+            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Multi", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.TypDecimal)
             objZFBuchLstFmt.Add(NameSpalte)
-            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Lohnkosten", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.oDecimal)
+            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Lohnkosten", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.TypDecimal)
             objZFBuchLstFmt.Add(NameSpalte)
 
-            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Kostenstelle", , Quatero.Basis.Datentypen.UtilDatentyp.oText)
+            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Kostenstelle", , Quatero.Basis.Datentypen.UtilDatentyp.TypString)
             objZFBuchLstFmt.Add(NameSpalte)
             NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Lohnart")
             objZFBuchLstFmt.Add(NameSpalte)
 
-            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("ZA", , Quatero.Basis.Datentypen.UtilDatentyp.oBoolean)
+            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("ZA", , Quatero.Basis.Datentypen.UtilDatentyp.TypString)
             objZFBuchLstFmt.Add(NameSpalte)
-            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("K", , Quatero.Basis.Datentypen.UtilDatentyp.oBoolean)
+            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("K", , Quatero.Basis.Datentypen.UtilDatentyp.TypString)
             objZFBuchLstFmt.Add(NameSpalte)
-            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("U", , Quatero.Basis.Datentypen.UtilDatentyp.oBoolean)
+            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("U", , Quatero.Basis.Datentypen.UtilDatentyp.TypString)
             objZFBuchLstFmt.Add(NameSpalte)
-            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("bez", , Quatero.Basis.Datentypen.UtilDatentyp.oBoolean)
+            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("bez", , Quatero.Basis.Datentypen.UtilDatentyp.TypString)
             objZFBuchLstFmt.Add(NameSpalte)
-            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("A", , Quatero.Basis.Datentypen.UtilDatentyp.oBoolean)
+            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("A", , Quatero.Basis.Datentypen.UtilDatentyp.TypString)
             objZFBuchLstFmt.Add(NameSpalte)
-            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Bemerkung", , Quatero.Basis.Datentypen.UtilDatentyp.oText)
+            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Bemerkung", , Quatero.Basis.Datentypen.UtilDatentyp.TypString)
             objZFBuchLstFmt.Add(NameSpalte)
-            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Überstunden", , Quatero.Basis.Datentypen.UtilDatentyp.oBoolean)
+            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Überstunden", , Quatero.Basis.Datentypen.UtilDatentyp.TypString)
             objZFBuchLstFmt.Add(NameSpalte)
-            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("ÜKat", , Quatero.Basis.Datentypen.UtilDatentyp.oText) 'Überstundenberechnungskategorie
+            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("ÜKat", , Quatero.Basis.Datentypen.UtilDatentyp.TypString) 'Überstundenberechnungskategorie
             objZFBuchLstFmt.Add(NameSpalte)
-            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Tag", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.oDecimal)
+            NameSpalte = New Quatero.Basis.ExcelConFeldFormat("Tag", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.TypDecimal)
             objZFBuchLstFmt.Add(NameSpalte)
 
 
@@ -1840,7 +1843,7 @@ Public Class ZeitErfBuchungenDaten
             ExcelCon1.FeldFormatColl = objZFBuchLstFmt
 
             ' Columns hidden in the grid are left out of the export.
-            ExcelCon1.InvisibleColsColl = GridBuchungen.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.[Enum])
+            ExcelCon1.InvisibleColsColl = GridBuchungen.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.Name)
 
 
             If BWExcelExport.CancellationPending Then

@@ -234,7 +234,7 @@ Partial Class ZeitErfBuchungenDatenStapelLoeschen
         Me.GridBuchungen.EvrovanDGVEnableFilter = True
         Me.GridBuchungen.EvrovanDGVFlackerfreiZeichnen = True
         Me.GridBuchungen.EvrovanDGVRegistryKey = "EvrovanForm_GridBuchungen"
-        Me.GridBuchungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.[Global]
+        Me.GridBuchungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.GridBuchungen.EvrovanDGVStyle = True
         Me.GridBuchungen.TabIndex = 0
         '
@@ -311,7 +311,7 @@ Partial Class ZeitErfBuchungenDatenStapelLoeschen
         Me.dtpAnlageDatumBis.Location = New System.Drawing.Point(227, 50)
         Me.dtpAnlageDatumBis.Name = "dtpAnlageDatumBis"
         Me.dtpAnlageDatumBis.Size = New System.Drawing.Size(121, 20)
-        Me.dtpAnlageDatumBis.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.None
+        Me.dtpAnlageDatumBis.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Standard
         Me.dtpAnlageDatumBis.TabIndex = 56
         Me.dtpAnlageDatumBis.Value = New Date(2019, 8, 29, 0, 0, 0, 0)
         Me.dtpAnlageDatumBis.ValueChangedCallback = Nothing
@@ -323,7 +323,7 @@ Partial Class ZeitErfBuchungenDatenStapelLoeschen
         Me.dtpAnlageDatumVon.Location = New System.Drawing.Point(84, 50)
         Me.dtpAnlageDatumVon.Name = "dtpAnlageDatumVon"
         Me.dtpAnlageDatumVon.Size = New System.Drawing.Size(121, 20)
-        Me.dtpAnlageDatumVon.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.None
+        Me.dtpAnlageDatumVon.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Standard
         Me.dtpAnlageDatumVon.TabIndex = 55
         Me.dtpAnlageDatumVon.Value = New Date(2019, 8, 29, 0, 0, 0, 0)
         Me.dtpAnlageDatumVon.ValueChangedCallback = Nothing
@@ -345,7 +345,7 @@ Partial Class ZeitErfBuchungenDatenStapelLoeschen
         Me.cmdLoeschen.Location = New System.Drawing.Point(12, 588)
         Me.cmdLoeschen.Name = "cmdLoeschen"
         Me.cmdLoeschen.Size = New System.Drawing.Size(105, 32)
-        Me.cmdLoeschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.QuadHeight
+        Me.cmdLoeschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.cmdLoeschen.EvrovanClickOnEnter = False
         Me.cmdLoeschen.EvrovanImageKey = "Minus"
         Me.cmdLoeschen.TabIndex = 16
@@ -360,7 +360,7 @@ Partial Class ZeitErfBuchungenDatenStapelLoeschen
         Me.cmdSchliessen.Location = New System.Drawing.Point(985, 588)
         Me.cmdSchliessen.Name = "cmdSchliessen"
         Me.cmdSchliessen.Size = New System.Drawing.Size(105, 32)
-        Me.cmdSchliessen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.QuadHeight
+        Me.cmdSchliessen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.cmdSchliessen.EvrovanClickOnEnter = False
         Me.cmdSchliessen.EvrovanImageKey = ""
         Me.cmdSchliessen.TabIndex = 17

@@ -73,14 +73,14 @@ Public Class ZeitErfBuchungenDatenStapelLoeschen
 
                 objWaitDialog = New Velbefen.ImExportWarteFeld
                 objWaitDialog.AnzeigeText = "Lade Buchungsdaten ... "
-                objWaitDialog.Picture = Velbefen.ImExportWarteFeld.ImExportGif.ExportTime
+                objWaitDialog.Picture = Velbefen.ImExportWarteFeld.ImExportGif.CloudExport
                 objWaitDialog.Show()
                 Application.DoEvents()
 
             Else
 
                 objWaitDialog.AnzeigeText = "Lade Buchungsdaten ... "
-                objWaitDialog.Picture = Velbefen.ImExportWarteFeld.ImExportGif.ExportTime
+                objWaitDialog.Picture = Velbefen.ImExportWarteFeld.ImExportGif.CloudExport
                 Application.DoEvents()
 
             End If
@@ -150,7 +150,7 @@ Public Class ZeitErfBuchungenDatenStapelLoeschen
         ' Otherwise the procedure is called without @MAEingrenzen.
         If Not Ma Is Nothing AndAlso Not Ma.Equals("") AndAlso IsNumeric(Ma) Then
 
-            Dim objMitarbeiter As Quatero.Adressen.Allgemein.Adresse = New Quatero.Adressen.Allgemein.Adresse(CInt(Ma), Quatero.Adressen.Allgemein.AdrGruppe.Mitarbeiter)
+            Dim objMitarbeiter As Quatero.Adressen.Allgemein.Adresse = New Quatero.Adressen.Allgemein.Adresse(CInt(Ma), Quatero.Adressen.Allgemein.AdrGruppe.Personal)
 
             If objMitarbeiter.Exists Then
 
@@ -229,10 +229,10 @@ Public Class ZeitErfBuchungenDatenStapelLoeschen
         ' The count shown here and the rows deleted below both come from the grid's current rows,
         ' so whatever the grid holds is exactly what gets deleted.
         Dim result As Basis.Forms.EvrovanMsgBoxResult = Basis.Forms.EvrovanMsgBox.Show("Sie sind dabei " & GridBuchungen.Rows.Count & " Zeiten zu löschen." & vbCrLf &
-                                                                                 "Möchten Sie diese Zeiten löschen?", Basis.Forms.EvrovanMsgBoxStyle.OkCancel,
+                                                                                 "Möchten Sie diese Zeiten löschen?", Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo,
                                                                                  "Löschen", "Abbrechen", "Zeiten löschen")
 
-        If Not result = Basis.Forms.EvrovanMsgBoxResult.OK Then
+        If Not result = Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
 
             Exit Sub
 
@@ -243,15 +243,15 @@ Public Class ZeitErfBuchungenDatenStapelLoeschen
         If Now.AddYears(-2) <= bisDatum Then
 
             result = Basis.Forms.EvrovanMsgBox.Show("Sie sind dabei Zeiten die noch nicht älter als 2 Jahre sind zu löschen." & vbCrLf &
-                                                                                 "Möchten Sie diese Zeiten trotzdem löschen?", Basis.Forms.EvrovanMsgBoxStyle.OkCancel,
+                                                                                 "Möchten Sie diese Zeiten trotzdem löschen?", Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo,
                                                                                  "Löschen", "Abbrechen", "Zeiten löschen")
 
-            If Not result = Basis.Forms.EvrovanMsgBoxResult.OK Then
+            If Not result = Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
 
                 Exit Sub
 
             End If
-            Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.Zeiterfassung, "Benutzer hat bestätigt, dass Zeiten die nicht älter als 2 Jahre sind, gelöscht werden sollen.")
+            Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.ZeitErf, "Benutzer hat bestätigt, dass Zeiten die nicht älter als 2 Jahre sind, gelöscht werden sollen.")
 
         End If
 
@@ -322,12 +322,12 @@ Public Class ZeitErfBuchungenDatenStapelLoeschen
                 End If
 
             Next
-            Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.Zeiterfassung, "Zeiten von " & vonDatum.ToShortDateString & " bis zum " & bisDatum.ToShortDateString & " gelöscht", Basis.ProgLog.Wichtigkeit.Info)
+            Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.ZeitErf, "Zeiten von " & vonDatum.ToShortDateString & " bis zum " & bisDatum.ToShortDateString & " gelöscht", Basis.ProgLog.Wichtigkeit.unkritisch)
 
         Catch ex As Exception
 
-            Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.Zeiterfassung, "Zeiten sollten von " & vonDatum.ToShortDateString & " bis zum " & bisDatum.ToShortDateString & " gelöscht werden." & vbCrLf &
-                                  "Fehler " & ex.Message, Basis.ProgLog.Wichtigkeit.Info)
+            Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.ZeitErf, "Zeiten sollten von " & vonDatum.ToShortDateString & " bis zum " & bisDatum.ToShortDateString & " gelöscht werden." & vbCrLf &
+                                  "Fehler " & ex.Message, Basis.ProgLog.Wichtigkeit.unkritisch)
 
         Finally
 

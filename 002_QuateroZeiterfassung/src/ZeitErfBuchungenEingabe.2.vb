@@ -60,7 +60,7 @@ Partial Public Class ZeitErfBuchungenEingabe
     Private Sub ZeitErfBuchungenEingabe_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         ' The employee is preselected only if PersonalNr exists as an address in the employee
         ' group. Value and displayed text are both set to the number.
-        If Quatero.Adressen.Allgemein.Adresse.Exists(m_ZeitErfMain.PersonalNr, Quatero.Adressen.Allgemein.AdrGruppe.Mitarbeiter) Then
+        If Quatero.Adressen.Allgemein.Adresse.Exists(m_ZeitErfMain.PersonalNr, Quatero.Adressen.Allgemein.AdrGruppe.Personal) Then
             Me.cmbMitarbeiter.EvrovanJITSelectedValue = m_ZeitErfMain.PersonalNr
             Me.cmbMitarbeiter.EvrovanJITSelectedText = m_ZeitErfMain.PersonalNr
         End If

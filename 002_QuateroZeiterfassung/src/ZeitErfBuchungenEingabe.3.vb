@@ -12,7 +12,7 @@ Partial Public Class ZeitErfBuchungenEingabe
 
     Private Sub cmdBuchen_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
            Handles cmdBuchen.Click
-        If Basis.ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.ZF_Buchung_Buchen, True) = False Then Exit Sub
+        If Basis.ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.ArbeitszeitenErfassen, True) = False Then Exit Sub
         ' These values stay as they are when KonfStundenberechung is Arbeitsstunden, because they
         ' are only overwritten in the other modes.
         Dim StdVon As String = "30.12.1899 16:45"
@@ -38,7 +38,7 @@ Partial Public Class ZeitErfBuchungenEingabe
                             If cmbTyp.SelectedIndex = 3 Then
                                 '!!! auch keine Eingabe bei Ausloeser erforderlich !
                             Else
-                                Basis.Forms.EvrovanMsgBox.Show("Sie müssen eine Zeitspanne angeben.", Basis.Forms.EvrovanMsgBoxStyle.IconInformation, "!!! INFO !!!")
+                                Basis.Forms.EvrovanMsgBox.Show("Sie müssen eine Zeitspanne angeben.", Basis.Forms.EvrovanMsgBoxStyle.PictureInformation, "!!! INFO !!!")
                             End If
                         End If
                     End If
@@ -166,7 +166,7 @@ Partial Public Class ZeitErfBuchungenEingabe
 
                     ' Prüfen Lizenzbedingung 
                     If Not Zeiterfassung.Pruefen_AnzahlMitarbeiter(lstZielmitarbeiter, CType(strDo, DateTime), m_ZeitErfMain.LizenzAnz) Then
-                        Basis.Forms.EvrovanMsgBox.Show("Mehr Mitarbeiter als die Lizenz erlaubt!", Basis.Forms.EvrovanMsgBoxStyle.IconInformation, "Lizenzüberschreitung")
+                        Basis.Forms.EvrovanMsgBox.Show("Mehr Mitarbeiter als die Lizenz erlaubt!", Basis.Forms.EvrovanMsgBoxStyle.PictureInformation, "Lizenzüberschreitung")
                         Return
                     End If
 
@@ -193,8 +193,8 @@ Partial Public Class ZeitErfBuchungenEingabe
                         If SqlConnector.DCount("ID", "ZF_Personal_Ausloese", "ID = " & intSatzID) > 0 Then
                             If Basis.Forms.EvrovanMsgBox.Show("Sie möchten einen bereits bestehenden Datensatz ändern." & _
                                                            "Die Eingabedaten dieser Änderung werden keiner weiteren Prüfung unterzogen.", _
-                                                           Basis.Forms.EvrovanMsgBoxStyle.OKCancel, _
-                                                           "Speichern", "Nicht speichern", "Hinweis") = Basis.Forms.EvrovanMsgBoxResult.Cancel Then
+                                                           Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, _
+                                                           "Speichern", "Nicht speichern", "Hinweis") = Basis.Forms.EvrovanMsgBoxResult.EvrovanCancel Then
                                 Exit Sub
                             End If
                         End If
@@ -205,8 +205,8 @@ Partial Public Class ZeitErfBuchungenEingabe
                                                            "Die Eingabedaten dieser Änderung werden keiner weiteren Prüfung " & _
                                                            "(Zeitüberschneidung, automatische Überstunden ermitteln) unterzogen." & vbNewLine & _
                                                            "Diese Prüfungen werden nur bei der Eingabe von neuen Datensätzen durchgeführt", _
-                                                           Basis.Forms.EvrovanMsgBoxStyle.OKCancel, _
-                                                           "Speichern", "Nicht speichern", "Hinweis") = Basis.Forms.EvrovanMsgBoxResult.Cancel Then
+                                                           Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, _
+                                                           "Speichern", "Nicht speichern", "Hinweis") = Basis.Forms.EvrovanMsgBoxResult.EvrovanCancel Then
                                 Exit Sub
                             End If
                         End If
@@ -222,7 +222,7 @@ Partial Public Class ZeitErfBuchungenEingabe
                     If Basis.Datentypen.UtilBool.Convert(Basis.Vorgaben.Vorgabe.GetVorgabewert("ZFBearbNMonatsabsch", True.ToString)) Then
                         Dim Monatsanz As Integer = Basis.Datentypen.UtilInt.NZ(ZeitErfConnect.SqlConnector.DCount("ID", "ZeitErf_Monatsabschluß", "AdrNr = " & intMitarbeiter & " AND Monat = '" & EvrovanCalendar.GetDatumsStringMonat(CType(strDo, Date)) & "'"), 0)
                         If Monatsanz > 0 Then
-                            Basis.Forms.EvrovanMsgBox.Show("Der Buchungssatz kann nicht geändert werden, da bereits ein Monatsabschluss für diesen Mitarbeiter und diesen Monat durchgefuhrt wurde", Basis.Forms.EvrovanMsgBoxStyle.OkOnly + Basis.Forms.EvrovanMsgBoxStyle.IconExclamation, "", "", "ZeiterfBuchungenEingabe", "MonatsabschlVorha", "Monat abgeschlossen")
+                            Basis.Forms.EvrovanMsgBox.Show("Der Buchungssatz kann nicht geändert werden, da bereits ein Monatsabschluss für diesen Mitarbeiter und diesen Monat durchgefuhrt wurde", Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly + Basis.Forms.EvrovanMsgBoxStyle.PictureExclamation, "", "", "ZeiterfBuchungenEingabe", "MonatsabschlVorha", "Monat abgeschlossen")
                             Exit Sub
                         End If
                     End If
@@ -260,13 +260,13 @@ Partial Public Class ZeitErfBuchungenEingabe
                     Me.neuAnlegen(True, blnSchreiben)
 
                 Else
-                    Basis.Forms.EvrovanMsgBox.Show("Sie müssen ein Datum angeben", Basis.Forms.EvrovanMsgBoxStyle.IconInformation, "!!! INFO !!!")
+                    Basis.Forms.EvrovanMsgBox.Show("Sie müssen ein Datum angeben", Basis.Forms.EvrovanMsgBoxStyle.PictureInformation, "!!! INFO !!!")
                 End If
             Else
                 If BuchungMitarbeiter Then
-                    Quatero.Basis.Forms.EvrovanMsgBox.Show("Es muss ein Mitarbeiter angegeben werden", Basis.Forms.EvrovanMsgBoxStyle.IconInformation, "!!! INFO !!!")
+                    Quatero.Basis.Forms.EvrovanMsgBox.Show("Es muss ein Mitarbeiter angegeben werden", Basis.Forms.EvrovanMsgBoxStyle.PictureInformation, "!!! INFO !!!")
                 Else
-                    Quatero.Basis.Forms.EvrovanMsgBox.Show("Es muss eine Kolonne angegeben werden", Basis.Forms.EvrovanMsgBoxStyle.IconInformation, "!!! INFO !!!")
+                    Quatero.Basis.Forms.EvrovanMsgBox.Show("Es muss eine Kolonne angegeben werden", Basis.Forms.EvrovanMsgBoxStyle.PictureInformation, "!!! INFO !!!")
                 End If
 
             End If

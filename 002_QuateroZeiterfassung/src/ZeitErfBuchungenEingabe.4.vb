@@ -217,7 +217,7 @@ Partial Public Class ZeitErfBuchungenEingabe
 
         ' The wage-cost toggle appears only if the default allows it. A missing default counts as
         ' allowed.
-        If UtilBool.NZ(Vorgabe.GetVorgabewert(Basis.Vorgaben.Disziplin.Zeiterfassung, VWV.ZFLohnkostenSichtbar), True) Then
+        If UtilBool.NZ(Vorgabe.GetVorgabewert("ZFLohnkostenSichtbar"), True) Then
             Dim LohnKostSichtbar = RegistryBool.GetSetting(RegistrySection.ZeiterfassungEingabeFelder, "FeldAusbLohnkosten", False)
             ' Each lambda captures the setting read when the menu was built and passes its
             ' inverse. Because the menu is rebuilt on every right-click, each click toggles the

@@ -44,16 +44,16 @@ Partial Public Class ZeitErfBuchungenEingabe
                     ' The date is remembered before the message, so each date warns only once
                     ' until a different date is entered.
                     dtDatumWarnung = dtDatum
-                    EvrovanMsgBox.Show("Der " & dtDatum.Date.ToShortDateString & " ist ein Samstag", EvrovanMsgBoxStyle.OkOnly + EvrovanMsgBoxStyle.Information, , , "Hinweis")
+                    EvrovanMsgBox.Show("Der " & dtDatum.Date.ToShortDateString & " ist ein Samstag", EvrovanMsgBoxStyle.ButtonOKOnly + EvrovanMsgBoxStyle.PictureInformation, "", "", "Hinweis")
                 ElseIf CDbl(Vorgabe.GetVorgabewert("chkWarnungSonntag")) = -1 AndAlso EvrovanCalendar.isSonntag(dtDatum) Then
                     dtDatumWarnung = dtDatum
-                    EvrovanMsgBox.Show("Der " & dtDatum.Date.ToShortDateString & " ist ein Sonntag", EvrovanMsgBoxStyle.OkOnly + EvrovanMsgBoxStyle.Information, , , "Hinweis")
+                    EvrovanMsgBox.Show("Der " & dtDatum.Date.ToShortDateString & " ist ein Sonntag", EvrovanMsgBoxStyle.ButtonOKOnly + EvrovanMsgBoxStyle.PictureInformation, "", "", "Hinweis")
                 ElseIf (EvrovanCalendar.IsFeiertag(dtDatum)) Then
                     dtDatumWarnung = dtDatum
-                    EvrovanMsgBox.Show("Der " & dtDatum.Date.ToShortDateString & " ist ein Feiertag", EvrovanMsgBoxStyle.OkOnly + EvrovanMsgBoxStyle.Information, , , "Hinweis")
+                    EvrovanMsgBox.Show("Der " & dtDatum.Date.ToShortDateString & " ist ein Feiertag", EvrovanMsgBoxStyle.ButtonOKOnly + EvrovanMsgBoxStyle.PictureInformation, "", "", "Hinweis")
                 ElseIf CDbl(Vorgabe.GetVorgabewert("chkWarnungFreierTag")) = -1 AndAlso EvrovanCalendar.IsFreierTag(dtDatum) Then
                     dtDatumWarnung = dtDatum
-                    EvrovanMsgBox.Show("Der " & dtDatum.Date.ToShortDateString & " ist ein freier Tag", EvrovanMsgBoxStyle.OkOnly + EvrovanMsgBoxStyle.Information, , , "Hinweis")
+                    EvrovanMsgBox.Show("Der " & dtDatum.Date.ToShortDateString & " ist ein freier Tag", EvrovanMsgBoxStyle.ButtonOKOnly + EvrovanMsgBoxStyle.PictureInformation, "", "", "Hinweis")
                 End If
             End If
 
@@ -473,7 +473,7 @@ Partial Public Class ZeitErfBuchungenEingabe
     End Sub
 
     Private Sub MitarbeiterSuchen()
-        Dim objADR As Adresse = Adresse.Suchen(AdrGruppe.Mitabeiter)
+        Dim objADR As Adresse = Adresse.Suchen(AdrGruppe.Personal)
         If objADR Is Nothing Then Exit Sub
         cmbMitarbeiter.EvrovanJITSelectedValue = objADR.Nummer
         ' The employee number serves as both the value and the shown text.

@@ -461,7 +461,6 @@ Partial Public Class ZeitErfBuchungenEingabe
 
     Private Property cmbProjClick As DateTime
     Private Property cmbMitarbeiterClick As DateTime
-    Private Property DblClickTime As TimeSpan
     Private Sub cmbProj_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmbProj.Click
         If e.Button = MouseButtons.Left Then
             'Logiker ermitteln, welcher vom Eingabe-Prinzip her nicht ganz so simpel ist.
@@ -506,7 +505,7 @@ Partial Public Class ZeitErfBuchungenEingabe
     Private Sub ZeitErfBuchungenEingabe_Leave(sender As Object, e As EventArgs) Handles Me.Leave
         ' The personnel number is handed on only if the address exists in the time-recording
         ' group.
-        If Adresse.Exists(cmbMitarbeiter.EvrovanJITSelectedValue, AdrGruppe.Zeiterfassung) Then
+        If Adresse.Exists(cmbMitarbeiter.EvrovanJITSelectedValue, AdrGruppe.Personal) Then
             m_ZeitErfMain.PersonalNr = cmbMitarbeiter.EvrovanJITSelectedValue
         End If
     End Sub

@@ -190,7 +190,7 @@ Partial Class ZeitErfBuchungenEingabe
         Me.txtTag.EvrovanDataBoundProzentBox = False
         Me.txtTag.EvrovanFormatEnabled = False
         Me.txtTag.EvrovanFormatString = "#,##0.00"
-        Me.txtTag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtTag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtTag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtTag.EvrovanOnFocusTextSelected = False
         Me.txtTag.EvrovanProzentAusgabeAktivieren = False
@@ -278,7 +278,7 @@ Partial Class ZeitErfBuchungenEingabe
         Me.stbVon.EvrovanDataBoundProzentBox = False
         Me.stbVon.EvrovanFormatEnabled = True
         Me.stbVon.EvrovanFormatString = "HH:MM"
-        Me.stbVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Uhrzeit
+        Me.stbVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TimeValue
         Me.stbVon.EvrovanOnFocusCursorOnTextEnd = False
         Me.stbVon.EvrovanOnFocusTextSelected = False
         Me.stbVon.EvrovanProzentAusgabeAktivieren = False
@@ -295,7 +295,7 @@ Partial Class ZeitErfBuchungenEingabe
         Me.stbBis.EvrovanDataBoundProzentBox = False
         Me.stbBis.EvrovanFormatEnabled = True
         Me.stbBis.EvrovanFormatString = "HH:MM"
-        Me.stbBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Uhrzeit
+        Me.stbBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TimeValue
         Me.stbBis.EvrovanOnFocusCursorOnTextEnd = False
         Me.stbBis.EvrovanOnFocusTextSelected = False
         Me.stbBis.EvrovanProzentAusgabeAktivieren = False
@@ -312,7 +312,7 @@ Partial Class ZeitErfBuchungenEingabe
         Me.stbPause.EvrovanDataBoundProzentBox = False
         Me.stbPause.EvrovanFormatEnabled = True
         Me.stbPause.EvrovanFormatString = "#,##0.00"
-        Me.stbPause.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.stbPause.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.stbPause.EvrovanOnFocusCursorOnTextEnd = False
         Me.stbPause.EvrovanOnFocusTextSelected = False
         Me.stbPause.EvrovanProzentAusgabeAktivieren = False
@@ -350,7 +350,7 @@ Partial Class ZeitErfBuchungenEingabe
         Me.btnNeuAnlegen.Location = New System.Drawing.Point(6, 146)
         Me.btnNeuAnlegen.Name = "btnNeuAnlegen"
         Me.btnNeuAnlegen.Size = New System.Drawing.Size(26, 24)
-        Me.btnNeuAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnNeuAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnNeuAnlegen.EvrovanClickOnEnter = False
         Me.btnNeuAnlegen.EvrovanImageKey = "Plus"
         Me.btnNeuAnlegen.TabIndex = 0
@@ -363,7 +363,7 @@ Partial Class ZeitErfBuchungenEingabe
         Me.cmdBuchen.Location = New System.Drawing.Point(931, 137)
         Me.cmdBuchen.Name = "cmdBuchen"
         Me.cmdBuchen.Size = New System.Drawing.Size(105, 32)
-        Me.cmdBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Groß
+        Me.cmdBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.cmdBuchen.EvrovanClickOnEnter = False
         Me.cmdBuchen.EvrovanImageKey = Nothing
         Me.cmdBuchen.TabIndex = 15
@@ -413,7 +413,7 @@ Partial Class ZeitErfBuchungenEingabe
         Me.txtBemerkung.EvrovanDataBoundProzentBox = False
         Me.txtBemerkung.EvrovanFormatEnabled = False
         Me.txtBemerkung.EvrovanFormatString = "#,##0.00"
-        Me.txtBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBemerkung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBemerkung.EvrovanOnFocusTextSelected = False
         Me.txtBemerkung.EvrovanProzentAusgabeAktivieren = False
@@ -430,7 +430,7 @@ Partial Class ZeitErfBuchungenEingabe
         Me.txtMulti.EvrovanDataBoundProzentBox = False
         Me.txtMulti.EvrovanFormatEnabled = False
         Me.txtMulti.EvrovanFormatString = "#,##0.00"
-        Me.txtMulti.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtMulti.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMulti.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMulti.EvrovanOnFocusTextSelected = False
         Me.txtMulti.EvrovanProzentAusgabeAktivieren = False
@@ -447,7 +447,7 @@ Partial Class ZeitErfBuchungenEingabe
         Me.txtLohn.EvrovanDataBoundProzentBox = False
         Me.txtLohn.EvrovanFormatEnabled = False
         Me.txtLohn.EvrovanFormatString = "#,##0.00"
-        Me.txtLohn.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtLohn.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtLohn.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtLohn.EvrovanOnFocusTextSelected = False
         Me.txtLohn.EvrovanProzentAusgabeAktivieren = False
@@ -504,7 +504,7 @@ Partial Class ZeitErfBuchungenEingabe
         Me.txtStunden.EvrovanDataBoundProzentBox = False
         Me.txtStunden.EvrovanFormatEnabled = True
         Me.txtStunden.EvrovanFormatString = "#,##0.00"
-        Me.txtStunden.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.txtStunden.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtStunden.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtStunden.EvrovanOnFocusTextSelected = False
         Me.txtStunden.EvrovanProzentAusgabeAktivieren = False

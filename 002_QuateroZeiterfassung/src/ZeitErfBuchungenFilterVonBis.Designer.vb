@@ -74,7 +74,7 @@ Partial Class ZeitErfBuchungenFilterVonBis
         Me.btnOk.Location = New System.Drawing.Point(39, 66)
         Me.btnOk.Name = "btnOk"
         Me.btnOk.Size = New System.Drawing.Size(105, 32)
-        Me.btnOk.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.M
+        Me.btnOk.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOk.EvrovanClickOnEnter = False
         Me.btnOk.EvrovanImageKey = Nothing
         Me.btnOk.TabIndex = 7
@@ -88,7 +88,7 @@ Partial Class ZeitErfBuchungenFilterVonBis
         Me.btnAbbrechen.Location = New System.Drawing.Point(177, 66)
         Me.btnAbbrechen.Name = "btnAbbrechen"
         Me.btnAbbrechen.Size = New System.Drawing.Size(105, 32)
-        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.M
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAbbrechen.EvrovanClickOnEnter = False
         Me.btnAbbrechen.EvrovanImageKey = Nothing
         Me.btnAbbrechen.TabIndex = 8

@@ -212,7 +212,7 @@ Partial Class ZeitErfExportEinstellungen
         Me.txtExportDatei.EvrovanDataBoundProzentBox = False
         Me.txtExportDatei.EvrovanFormatEnabled = False
         Me.txtExportDatei.EvrovanFormatString = "#,##0.00"
-        Me.txtExportDatei.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.str_Double
+        Me.txtExportDatei.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtExportDatei.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtExportDatei.EvrovanOnFocusTextSelected = False
         Me.txtExportDatei.EvrovanProzentAusgabeAktivieren = False
@@ -288,7 +288,7 @@ Partial Class ZeitErfExportEinstellungen
         Me.dtpBis.Location = New System.Drawing.Point(84, 57)
         Me.dtpBis.Name = "dtpBis"
         Me.dtpBis.Size = New System.Drawing.Size(200, 20)
-        Me.dtpBis.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.day
+        Me.dtpBis.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Tag
         Me.dtpBis.TabIndex = 5
         Me.dtpBis.ValueChangedCallback = Nothing
         '
@@ -299,7 +299,7 @@ Partial Class ZeitErfExportEinstellungen
         Me.dtpVon.Location = New System.Drawing.Point(84, 31)
         Me.dtpVon.Name = "dtpVon"
         Me.dtpVon.Size = New System.Drawing.Size(200, 20)
-        Me.dtpVon.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.day
+        Me.dtpVon.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Tag
         Me.dtpVon.TabIndex = 4
         Me.dtpVon.ValueChangedCallback = Nothing
         '

@@ -226,8 +226,8 @@ Public Class ZeitErfExportEinstellungen
     Private Sub txtExportDatei_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles txtExportDatei.PreviewKeyDown
         If e.KeyCode = Keys.Enter Then
             If Not System.IO.File.Exists(txtExportDatei.Text) Then
-                Dim rc As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Die angegebene Datei existiert nicht." & vbNewLine & "Soll die Datei angelegt werden?", EvrovanMsgBoxStyle.YesNo, "Datei anlegen", "andere Datei auswählen", "ZeitErfExportEinst", "DateiNichtGefunden", "Datei nicht gefunden")
-                If rc = EvrovanMsgBoxResult.Yes Then
+                Dim rc As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Die angegebene Datei existiert nicht." & vbNewLine & "Soll die Datei angelegt werden?", EvrovanMsgBoxStyle.ButtonYesNo, "Datei anlegen", "andere Datei auswählen", "ZeitErfExportEinst", "DateiNichtGefunden", "Datei nicht gefunden")
+                If rc = EvrovanMsgBoxResult.EvrovanYes Then
                     ' File.Create does not create directories, so the folder must already exist.
                     If System.IO.Directory.Exists(UtilString.GetPathName(txtExportDatei.Text)) Then
                         Try
@@ -240,7 +240,7 @@ Public Class ZeitErfExportEinstellungen
                     Else
                         MessageBox.Show("Das angegebene Verzeichnis existiert nicht.", "Falsches Verzeichnis", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
-                ElseIf rc = EvrovanMsgBoxResult.No Then
+                ElseIf rc = EvrovanMsgBoxResult.EvrovanNo Then
                     ExportDateiSuchen()
                 Else
                     ' Any other result, such as closing the dialog, leaves the path unchanged.

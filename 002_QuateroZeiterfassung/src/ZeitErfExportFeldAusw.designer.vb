@@ -57,7 +57,7 @@ Partial Class ZeitErfExportFeldAusw
 		Me.grdvFelder.EvrovanDGVColsNotInvisible = Nothing
 		Me.grdvFelder.EvrovanDGVEditColumns = Nothing
 		Me.grdvFelder.EvrovanDGVRegistryKey = ""
-		Me.grdvFelder.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Both
+		Me.grdvFelder.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
 		Me.grdvFelder.TabIndex = 0
 		'
 		'ZeitErfExportFeldAusw

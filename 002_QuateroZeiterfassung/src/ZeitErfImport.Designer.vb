@@ -138,7 +138,7 @@ Partial Class ZeitErfImport
         Me.btnImportDateiAuswahl.Location = New System.Drawing.Point(744, 17)
         Me.btnImportDateiAuswahl.Name = "btnImportDateiAuswahl"
         Me.btnImportDateiAuswahl.Size = New System.Drawing.Size(26, 24)
-        Me.btnImportDateiAuswahl.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.kleiner
+        Me.btnImportDateiAuswahl.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnImportDateiAuswahl.EvrovanClickOnEnter = False
         Me.btnImportDateiAuswahl.EvrovanImageKey = Nothing
         Me.btnImportDateiAuswahl.TabIndex = 1
@@ -155,7 +155,7 @@ Partial Class ZeitErfImport
         Me.txtImportPfad.EvrovanDataBoundProzentBox = False
         Me.txtImportPfad.EvrovanFormatEnabled = False
         Me.txtImportPfad.EvrovanFormatString = "#,##0.00"
-        Me.txtImportPfad.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Prozent
+        Me.txtImportPfad.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtImportPfad.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtImportPfad.EvrovanOnFocusTextSelected = False
         Me.txtImportPfad.EvrovanProzentAusgabeAktivieren = False
@@ -260,7 +260,7 @@ Partial Class ZeitErfImport
         Me.dgvZeiten.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn13)
         Me.dgvZeiten.EvrovanDGVEditColumns = Nothing
         Me.dgvZeiten.EvrovanDGVRegistryKey = ""
-        Me.dgvZeiten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.DisplayIndex
+        Me.dgvZeiten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.dgvZeiten.EvrovanDGVStyle = True
         Me.dgvZeiten.TabIndex = 0
         '
@@ -271,7 +271,7 @@ Partial Class ZeitErfImport
         Me.btnImportStart.Location = New System.Drawing.Point(786, 534)
         Me.btnImportStart.Name = "btnImportStart"
         Me.btnImportStart.Size = New System.Drawing.Size(105, 32)
-        Me.btnImportStart.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.größer
+        Me.btnImportStart.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnImportStart.EvrovanClickOnEnter = False
         Me.btnImportStart.EvrovanImageKey = Nothing
         Me.btnImportStart.TabIndex = 3
@@ -321,7 +321,7 @@ Partial Class ZeitErfImport
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = -124
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ZeiterfassungImport
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfZeitenImport
         Me.EvrovanGroupBox1.ResumeLayout(False)
         Me.EvrovanGroupBox1.PerformLayout()
         Me.EvrovanGroupBox2.ResumeLayout(False)

@@ -77,7 +77,7 @@ Public Class ZeitErfImport
     ''' Answering No corresponds to the Details button.
     ''' </summary>
     Private Sub FehlerImport(ByVal dir As Dictionary(Of Integer, String))
-        If EvrovanMsgBox.Show("Es gibt mindestens einen Fehler beim Importieren", EvrovanMsgBoxStyle.vbYesNo, "OK", "Details", "Fehler") = EvrovanMsgBoxResult.No Then
+        If EvrovanMsgBox.Show("Es gibt mindestens einen Fehler beim Importieren", EvrovanMsgBoxStyle.ButtonYesNo, "OK", "Details", "Fehler") = EvrovanMsgBoxResult.EvrovanNo Then
             For Each tmpEntry In dir
             Next tmpEntry
         End If
@@ -352,7 +352,7 @@ Public Class ZeitErfImport
                 CBLA.SelectedIndex = -1
                 CBLA.DropDownWidth = 200
             Else
-                EvrovanMsgBox.Show("Datei konnte nicht gefunden werden.", EvrovanMsgBoxStyle.VbOKOnly)
+                EvrovanMsgBox.Show("Datei konnte nicht gefunden werden.", EvrovanMsgBoxStyle.ButtonOKOnly)
                 dt.Clear()
                 dgvZeiten.Columns.Clear()
                 dgvZeiten.Rows.Clear()
@@ -428,7 +428,7 @@ Public Class ZeitErfImport
             ' Must match exactly the text GetMAString builds for -1.
             If node.Text = "-1 - leere Zelle" Then
                 node.Checked = False
-                If EvrovanMsgBox.Show("Ein oder Mehrere Daten in der Mitarbeiterspalte waren leer." & vbNewLine & "Soll der Baumknoten entfernt werden?", EvrovanMsgBoxStyle.vbYesNo, "entfernen", "behalten", "ZeitErfImport", "MitarbeiterFehlt", "Fehler!") = EvrovanMsgBoxResult.Yes Then
+                If EvrovanMsgBox.Show("Ein oder Mehrere Daten in der Mitarbeiterspalte waren leer." & vbNewLine & "Soll der Baumknoten entfernt werden?", EvrovanMsgBoxStyle.ButtonYesNo, "entfernen", "behalten", "ZeitErfImport", "MitarbeiterFehlt", "Fehler!") = EvrovanMsgBoxResult.EvrovanYes Then
                     node.Remove()
                 Else
                     node.Checked = False
@@ -551,15 +551,15 @@ Public Class ZeitErfImport
                         Next
                     Next
                     If blnFehlerImport Then
-                        EvrovanMultiLineMsgBox.Show(strFehlerImport, EvrovanMsgBoxStyle.vbOKOnlyMultiLine, Nothing, Nothing, "ZeitErfImport", "FehlerImport", "Fehler bim Import")
+                        EvrovanMultiLineMsgBox.Show(strFehlerImport, EvrovanMsgBoxStyle.ButtonOKOnly, Nothing, Nothing, "ZeitErfImport", "FehlerImport", "Fehler bim Import")
                     End If
                     If bChecked = True Then
-                        EvrovanMsgBox.Show("Importvorgang abgeschlossen.", EvrovanMsgBoxStyle.VbOKOnly)
+                        EvrovanMsgBox.Show("Importvorgang abgeschlossen.", EvrovanMsgBoxStyle.ButtonOKOnly)
                     Else
-                        EvrovanMsgBox.Show("Importvorgang fehlgeschlagen, kein Mitarbeiter ausgewählt!", EvrovanMsgBoxStyle.VbOKOnly)
+                        EvrovanMsgBox.Show("Importvorgang fehlgeschlagen, kein Mitarbeiter ausgewählt!", EvrovanMsgBoxStyle.ButtonOKOnly)
                     End If
                 Catch ex As Exception
-                    EvrovanMsgBox.Show("Importvorgang fehlgeschlagen!", EvrovanMsgBoxStyle.VbOKOnly)
+                    EvrovanMsgBox.Show("Importvorgang fehlgeschlagen!", EvrovanMsgBoxStyle.ButtonOKOnly)
                 End Try
             Else
                 Try
@@ -582,15 +582,15 @@ Public Class ZeitErfImport
                         Next
                     Next
                     If blnFehlerImport Then
-                        EvrovanMsgBox.Show(strFehlerImport, EvrovanMsgBoxStyle.VbOKOnly)
+                        EvrovanMsgBox.Show(strFehlerImport, EvrovanMsgBoxStyle.ButtonOKOnly)
                     End If
                     If bChecked = True Then
-                        EvrovanMsgBox.Show("Importvorgang abgeschlossen.", EvrovanMsgBoxStyle.VbOKOnly)
+                        EvrovanMsgBox.Show("Importvorgang abgeschlossen.", EvrovanMsgBoxStyle.ButtonOKOnly)
                     Else
-                        EvrovanMsgBox.Show("Importvorgang fehlgeschlagen, kein Mitarbeiter ausgewählt!", EvrovanMsgBoxStyle.VbOKOnly)
+                        EvrovanMsgBox.Show("Importvorgang fehlgeschlagen, kein Mitarbeiter ausgewählt!", EvrovanMsgBoxStyle.ButtonOKOnly)
                     End If
                 Catch ex As Exception
-                    EvrovanMsgBox.Show("Importvorgang fehlgeschlagen!", EvrovanMsgBoxStyle.VbOKOnly)
+                    EvrovanMsgBox.Show("Importvorgang fehlgeschlagen!", EvrovanMsgBoxStyle.ButtonOKOnly)
                 End Try
             End If
         Catch ex As Exception

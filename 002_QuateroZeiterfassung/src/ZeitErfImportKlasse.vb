@@ -141,7 +141,7 @@ Public Class ZeitErfImportKlasse
 
                 ' Must run after ExecuteNonQuery so the ID of the row just inserted is read back
                 ' and linked to the cost posting.
-                NeueID = Zeiterfassung.ZeitErfAllgemein.GetLastID("ZF_Personal_Zeiten")
+                NeueID = ZeitErfAllgemein.GetLastID("ZF_Personal_Zeiten")
 
                 Dim isoü As New ZeitErfKostenüberwachung
                 isoü.ZF_SatzID = NeueID

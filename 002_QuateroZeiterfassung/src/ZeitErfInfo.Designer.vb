@@ -53,7 +53,7 @@ Partial Class ZeitErfInfo
         Me.Name = "ZeitErfInfo"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.None
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.Text = "ZeitErfInfo"
         Me.ResumeLayout(False)
 

@@ -48,7 +48,7 @@ Partial Class ZeitErfKonfArbeitszeiten
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Forms_ZeitErfarbeitszeiten
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfEinstellungen
         Me.Text = "ZeitErfKonfArbeitszeiten"
         Me.ResumeLayout(False)
 

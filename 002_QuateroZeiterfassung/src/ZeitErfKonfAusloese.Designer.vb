@@ -134,7 +134,7 @@ Partial Class ZeitErfKonfAusloese
         Me.grdvAusloese.EvrovanDGVColsNotInvisible = Nothing
         Me.grdvAusloese.EvrovanDGVEditColumns = Nothing
         Me.grdvAusloese.EvrovanDGVRegistryKey = ""
-        Me.grdvAusloese.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdvAusloese.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdvAusloese.TabIndex = 4
         Me.grdvAusloese.Tag = "ZeitErfKonfAusloese"
         '
@@ -149,7 +149,7 @@ Partial Class ZeitErfKonfAusloese
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Forms_ZeitErfarbeitszeiten
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfEinstellungen
         Me.Text = "ZeitErfKonfAusloese"
         Me.grpBoxAusloese.ResumeLayout(False)
         CType(Me.EvrovanBindingNavigator1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -164,7 +164,7 @@ Partial Class ZeitErfKonfKolonneAnlegenData
         Me.grdvAusgewählt.EvrovanDGVColsNotInvisible = Nothing
         Me.grdvAusgewählt.EvrovanDGVEditColumns = Nothing
         Me.grdvAusgewählt.EvrovanDGVRegistryKey = ""
-        Me.grdvAusgewählt.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.All
+        Me.grdvAusgewählt.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdvAusgewählt.TabIndex = 3
         Me.grdvAusgewählt.Tag = "ZeitErfKonfKolonneAnlegenData"
         '
@@ -184,7 +184,7 @@ Partial Class ZeitErfKonfKolonneAnlegenData
         Me.grdvZurAuswahl.EvrovanDGVColsNotInvisible = Nothing
         Me.grdvZurAuswahl.EvrovanDGVEditColumns = Nothing
         Me.grdvZurAuswahl.EvrovanDGVRegistryKey = ""
-        Me.grdvZurAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.All
+        Me.grdvZurAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdvZurAuswahl.TabIndex = 1
         Me.grdvZurAuswahl.Tag = "ZeitErfKonfKolonneAnlegenData"
         '
@@ -197,7 +197,7 @@ Partial Class ZeitErfKonfKolonneAnlegenData
         Me.tbKolonnenName.EvrovanDataBoundProzentBox = False
         Me.tbKolonnenName.EvrovanFormatEnabled = False
         Me.tbKolonnenName.EvrovanFormatString = "#,##0.00"
-        Me.tbKolonnenName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimals
+        Me.tbKolonnenName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbKolonnenName.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbKolonnenName.EvrovanOnFocusTextSelected = False
         Me.tbKolonnenName.EvrovanProzentAusgabeAktivieren = False
@@ -216,7 +216,7 @@ Partial Class ZeitErfKonfKolonneAnlegenData
         Me.tbTomTomID.EvrovanDataBoundProzentBox = False
         Me.tbTomTomID.EvrovanFormatEnabled = False
         Me.tbTomTomID.EvrovanFormatString = "#,##0.00"
-        Me.tbTomTomID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimals
+        Me.tbTomTomID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbTomTomID.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbTomTomID.EvrovanOnFocusTextSelected = False
         Me.tbTomTomID.EvrovanProzentAusgabeAktivieren = False
@@ -236,7 +236,7 @@ Partial Class ZeitErfKonfKolonneAnlegenData
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfKolonnenAnlegen
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfEinstellungen
         Me.Tag = "ZeitErfKonfKolonneAnlegenData"
         Me.Text = "ZeitErfKonfKolonneAnlegenData"
         Me.GroupBox1.ResumeLayout(False)

@@ -135,7 +135,7 @@ Partial Class ZeitErfKonfKolonnenAnlegen
         Me.grdvKolonnen.EvrovanDGVColsNotInvisible = Nothing
         Me.grdvKolonnen.EvrovanDGVEditColumns = Nothing
         Me.grdvKolonnen.EvrovanDGVRegistryKey = ""
-        Me.grdvKolonnen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.DisplayIndex
+        Me.grdvKolonnen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.grdvKolonnen.TabIndex = 0
         Me.grdvKolonnen.Tag = "ZeitErfKonfKolonnenAnlegen"
         '
@@ -183,7 +183,7 @@ Partial Class ZeitErfKonfKolonnenAnlegen
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfKonfOptForm
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfEinstellungen
         Me.Text = "ZeitErfKonfKolonnenAnlegen"
         Me.grpBoxKolonnen.ResumeLayout(False)
         CType(Me.EvrovanBindingNavigator1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -16,7 +16,7 @@ Public Class ZeitErfKonfKolonnenAnlegen
         loadKolonnen()
         Dim VersionsID As Integer
         ' A missing setting falls back to 10, which hides the fields.
-        VersionsID = NZ(Vorgabe.GetVorgabewert("EvrovanModul_Zeiterfassung", "10"), 10)
+        VersionsID = UtilInt.NZ(Vorgabe.GetVorgabewert("EvrovanModul_Zeiterfassung", "10"), 10)
         If VersionsID = 10 Then
             MyBase.FelderEinAusBlenden("ZeitErfKonfKolonnenAnlegen", False)
         Else
@@ -92,7 +92,7 @@ Public Class ZeitErfKonfKolonnenAnlegen
 
     Private Sub cmdDelKolonne_Click(sender As Object, e As EventArgs) Handles cmdDelKolonne.Click
         If grdvKolonnen.SelectedRows.Count > 0 Then
-            If Quatero.Basis.Forms.EvrovanMsgBox.Show("Wollen Sie wirklich alle ausgewählten Kolonnen löschen?", EvrovanMsgBoxStyle.YesNo, "löschen", "nicht löschen", "Ausgewählte Kolonnen löschen") = EvrovanMsgBoxResult.Yes Then
+            If Quatero.Basis.Forms.EvrovanMsgBox.Show("Wollen Sie wirklich alle ausgewählten Kolonnen löschen?", EvrovanMsgBoxStyle.ButtonYesNo, "löschen", "nicht löschen", "Ausgewählte Kolonnen löschen") = EvrovanMsgBoxResult.EvrovanYes Then
                 Dim liste As String = ""
                 Dim liste2 As String = ""
                 ' Two selected IDs 3 and 7 give "KolonneID = 3 OR KolonneID = 7" and the same with

@@ -124,7 +124,7 @@ Partial Class ZeitErfKonfKostenstellen
         Me.grdvKST.EvrovanDGVColsNotInvisible = Nothing
         Me.grdvKST.EvrovanDGVEditColumns = Nothing
         Me.grdvKST.EvrovanDGVRegistryKey = ""
-        Me.grdvKST.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.FullOnClosing
+        Me.grdvKST.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdvKST.TabIndex = 4
         Me.grdvKST.Tag = "ZeitErfKonfLohnarten"
         '
@@ -139,7 +139,7 @@ Partial Class ZeitErfKonfKostenstellen
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfKonfKostenstellen
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfEinstellungen
         Me.Text = "ZeitErfKonfKostenstellen"
         Me.grpKST.ResumeLayout(False)
         CType(Me.EvrovanBindingNavigator1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -153,7 +153,7 @@ Partial Class ZeitErfKonfLohnarten
         Me.grdvLohnartNr.EvrovanDGVColsNotInvisible = Nothing
         Me.grdvLohnartNr.EvrovanDGVEditColumns = Nothing
         Me.grdvLohnartNr.EvrovanDGVRegistryKey = ""
-        Me.grdvLohnartNr.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.total
+        Me.grdvLohnartNr.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdvLohnartNr.TabIndex = 4
         Me.grdvLohnartNr.Tag = "ZeitErfKonfLohnarten"
         '
@@ -168,7 +168,7 @@ Partial Class ZeitErfKonfLohnarten
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.HK_ZFL_KLA
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Zeiterfassung
         Me.Text = "ZeitErfKonfLohnarten"
         Me.grpBoxLohnartNr.ResumeLayout(False)
         CType(Me.EvrovanBindingNavigator1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -49,7 +49,7 @@ Partial Class ZeitErfKonfMonteure
         Me.grdvMonteure.EvrovanDGVColsNotInvisible = Nothing
         Me.grdvMonteure.EvrovanDGVEditColumns = Nothing
         Me.grdvMonteure.EvrovanDGVRegistryKey = ""
-        Me.grdvMonteure.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.MandantAnwender
+        Me.grdvMonteure.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdvMonteure.TabIndex = 0
         Me.grdvMonteure.Tag = "ZeitErfKonfMonteure"
         '
@@ -97,7 +97,7 @@ Partial Class ZeitErfKonfMonteure
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.EvrovanModul_Zeiterfassung_Konfiguration_Monteure
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfEinstellungen
         Me.Text = "ZeitErfKonfMonteure"
         CType(Me.grdvMonteure, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.BSMonteure, System.ComponentModel.ISupportInitialize).EndInit()

@@ -277,7 +277,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.VorgabeCheckBox2.VorgabeInfoText = ""
         Me.VorgabeCheckBox2.VorgabeKey = "chkSollAlsIstOderStunden"
         Me.VorgabeCheckBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Meldung
+        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'GroupBox7
         '
@@ -320,7 +320,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkAlteAZAutomImport.VorgabeInfoText = ""
         Me.chkAlteAZAutomImport.VorgabeKey = "chkAlteAZMImportieren"
         Me.chkAlteAZAutomImport.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkAlteAZAutomImport.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkAlteAZAutomImport.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'GroupBox5
         '
@@ -396,7 +396,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkBlockzeitSonntag.VorgabeInfoText = Nothing
         Me.chkBlockzeitSonntag.VorgabeKey = "chkBlockzeitSonntag"
         Me.chkBlockzeitSonntag.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkBlockzeitSonntag.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkBlockzeitSonntag.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkBlockzeitSamstag
         '
@@ -412,7 +412,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkBlockzeitSamstag.VorgabeInfoText = Nothing
         Me.chkBlockzeitSamstag.VorgabeKey = "chkBlockzeitSamstag"
         Me.chkBlockzeitSamstag.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkBlockzeitSamstag.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkBlockzeitSamstag.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkBlockzeitFreierTag
         '
@@ -428,7 +428,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkBlockzeitFreierTag.VorgabeInfoText = Nothing
         Me.chkBlockzeitFreierTag.VorgabeKey = "chkBlockzeitFreierTag"
         Me.chkBlockzeitFreierTag.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkBlockzeitFreierTag.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkBlockzeitFreierTag.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkBlockzeitFreitag
         '
@@ -444,7 +444,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkBlockzeitFreitag.VorgabeInfoText = Nothing
         Me.chkBlockzeitFreitag.VorgabeKey = "chkBlockzeitFeiertag"
         Me.chkBlockzeitFreitag.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkBlockzeitFreitag.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkBlockzeitFreitag.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'GroupBox4
         '
@@ -520,7 +520,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkWarnungSonntag.VorgabeInfoText = Nothing
         Me.chkWarnungSonntag.VorgabeKey = "chkWarnungSonntag"
         Me.chkWarnungSonntag.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkWarnungSonntag.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkWarnungSonntag.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkWarnungSamstag
         '
@@ -536,7 +536,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkWarnungSamstag.VorgabeInfoText = Nothing
         Me.chkWarnungSamstag.VorgabeKey = "chkWarnungSamstag"
         Me.chkWarnungSamstag.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkWarnungSamstag.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkWarnungSamstag.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkWarnungFreierTag
         '
@@ -552,7 +552,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkWarnungFreierTag.VorgabeInfoText = Nothing
         Me.chkWarnungFreierTag.VorgabeKey = "chkWarnungFreierTag"
         Me.chkWarnungFreierTag.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkWarnungFreierTag.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkWarnungFreierTag.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkWarnungFreitag
         '
@@ -571,7 +571,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkWarnungFreitag.VorgabeInfoText = Nothing
         Me.chkWarnungFreitag.VorgabeKey = ""
         Me.chkWarnungFreitag.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Sonstige
-        Me.chkWarnungFreitag.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkWarnungFreitag.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'GroupBox6
         '
@@ -624,7 +624,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.VorgabeCheckBox3.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox3.VorgabeKey = "ZFBearbNMonatsabsch"
         Me.VorgabeCheckBox3.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'lblBezZuLS
         '
@@ -660,7 +660,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkBezZuLS.VorgabeInfoText = Nothing
         Me.chkBezZuLS.VorgabeKey = "chkBezZuLS"
         Me.chkBezZuLS.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkBezZuLS.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkBezZuLS.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkZAzuLS
         '
@@ -676,7 +676,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkZAzuLS.VorgabeInfoText = Nothing
         Me.chkZAzuLS.VorgabeKey = "chkZAzuLS"
         Me.chkZAzuLS.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkZAzuLS.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkZAzuLS.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'GroupBox2
         '
@@ -706,7 +706,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkKrankTageweise.VorgabeInfoText = Nothing
         Me.chkKrankTageweise.VorgabeKey = "chkKrankTageweise"
         Me.chkKrankTageweise.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkKrankTageweise.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkKrankTageweise.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label1
         '
@@ -742,7 +742,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkUrlaubTageweise.VorgabeInfoText = Nothing
         Me.chkUrlaubTageweise.VorgabeKey = "chkUrlaubTageweise"
         Me.chkUrlaubTageweise.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkUrlaubTageweise.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkUrlaubTageweise.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'GroupBox1
         '
@@ -790,7 +790,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.txtMeldungAb.VorgabeInfoText = Nothing
         Me.txtMeldungAb.VorgabeKey = "txtMeldungAb"
         Me.txtMeldungAb.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.txtMeldungAb.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.txtMeldungAb.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkMeldungAb
         '
@@ -805,7 +805,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkMeldungAb.VorgabeInfoText = Nothing
         Me.chkMeldungAb.VorgabeKey = "chkMeldungAb"
         Me.chkMeldungAb.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkMeldungAb.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkMeldungAb.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'RadGroupStunden
         '
@@ -827,7 +827,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.RadGroupStunden.VorgabeKey = "grpStundenberechnung"
         Me.RadGroupStunden.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
         Me.RadGroupStunden.VorgabeSelectedValue = -1
-        Me.RadGroupStunden.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.RadGroupStunden.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'lblSollAZ
         '
@@ -931,7 +931,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.txtAusbezahlenAbStunden.VorgabeInfoText = Nothing
         Me.txtAusbezahlenAbStunden.VorgabeKey = "txtAusbezahlenAbStunden"
         Me.txtAusbezahlenAbStunden.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.txtAusbezahlenAbStunden.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.txtAusbezahlenAbStunden.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'lblÜberstwenn2
         '
@@ -998,7 +998,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkÜstdAusbezahlen.VorgabeInfoText = Nothing
         Me.chkÜstdAusbezahlen.VorgabeKey = "chkÜStdAusbezahlen"
         Me.chkÜstdAusbezahlen.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkÜstdAusbezahlen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkÜstdAusbezahlen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkZeitErfFesteFeiertageBezahlen
         '
@@ -1014,7 +1014,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkZeitErfFesteFeiertageBezahlen.VorgabeInfoText = Nothing
         Me.chkZeitErfFesteFeiertageBezahlen.VorgabeKey = "chkZeitErfFesteFeiertagBezahlen"
         Me.chkZeitErfFesteFeiertageBezahlen.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkZeitErfFesteFeiertageBezahlen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkZeitErfFesteFeiertageBezahlen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkÜstdOhneMulti
         '
@@ -1030,7 +1030,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkÜstdOhneMulti.VorgabeInfoText = Nothing
         Me.chkÜstdOhneMulti.VorgabeKey = "chkÜStdOhneMulti"
         Me.chkÜstdOhneMulti.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkÜstdOhneMulti.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkÜstdOhneMulti.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'TabPage2
         '
@@ -1121,13 +1121,13 @@ Partial Public Class ZeitErfKonfiguration
         Me.cmbLSUndefLa.Size = New System.Drawing.Size(62, 21)
         Me.cmbLSUndefLa.TabIndex = 18
         Me.cmbLSUndefLa.Tag = "ZeitErfVorgabenMain"
-        Me.cmbLSUndefLa.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.cboValue
+        Me.cmbLSUndefLa.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbLSUndefLa.VorgabeDefaultValue = Nothing
         Me.cmbLSUndefLa.VorgabeInfoText = "Hierzu zählen alle Kostenstellen, die nicht die Kostenstellenart Lohn, Produktive" &
     " Stunden oder Fahrtzeit haben"
         Me.cmbLSUndefLa.VorgabeKey = "ZF_LSSonsige_Lohnart"
         Me.cmbLSUndefLa.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.cmbLSUndefLa.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.cmbLSUndefLa.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'cmbLSArbLa
         '
@@ -1162,12 +1162,12 @@ Partial Public Class ZeitErfKonfiguration
         Me.cmbLSArbLa.Size = New System.Drawing.Size(62, 21)
         Me.cmbLSArbLa.TabIndex = 16
         Me.cmbLSArbLa.Tag = "ZeitErfVorgabenMain"
-        Me.cmbLSArbLa.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.cboValue
+        Me.cmbLSArbLa.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbLSArbLa.VorgabeDefaultValue = Nothing
         Me.cmbLSArbLa.VorgabeInfoText = "Hierzu zählen Kostenstellen mit der Kostenstellenart Lohn und Produktive Stunden"
         Me.cmbLSArbLa.VorgabeKey = "ZF_LSArbeits_Lohnart"
         Me.cmbLSArbLa.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.cmbLSArbLa.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.cmbLSArbLa.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'cmbLSAnfahrLa
         '
@@ -1202,12 +1202,12 @@ Partial Public Class ZeitErfKonfiguration
         Me.cmbLSAnfahrLa.Size = New System.Drawing.Size(62, 21)
         Me.cmbLSAnfahrLa.TabIndex = 14
         Me.cmbLSAnfahrLa.Tag = "ZeitErfVorgabenMain"
-        Me.cmbLSAnfahrLa.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.cboValue
+        Me.cmbLSAnfahrLa.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbLSAnfahrLa.VorgabeDefaultValue = Nothing
         Me.cmbLSAnfahrLa.VorgabeInfoText = "Hierzu zählen Kostenstellen mit der Kostenstellenart Fahrtzeit"
         Me.cmbLSAnfahrLa.VorgabeKey = "ZF_LSAnfahrt_Lohnart"
         Me.cmbLSAnfahrLa.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.cmbLSAnfahrLa.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.cmbLSAnfahrLa.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label6
         '
@@ -1308,12 +1308,12 @@ Partial Public Class ZeitErfKonfiguration
         Me.cmbUndefZLa.Size = New System.Drawing.Size(62, 21)
         Me.cmbUndefZLa.TabIndex = 18
         Me.cmbUndefZLa.Tag = "ZeitErfVorgabenMain"
-        Me.cmbUndefZLa.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.cboValue
+        Me.cmbUndefZLa.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbUndefZLa.VorgabeDefaultValue = Nothing
         Me.cmbUndefZLa.VorgabeInfoText = Nothing
         Me.cmbUndefZLa.VorgabeKey = "ZF_Sonsigezeit_Lohnart"
         Me.cmbUndefZLa.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.cmbUndefZLa.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.cmbUndefZLa.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'cmbUndefZKST
         '
@@ -1348,12 +1348,12 @@ Partial Public Class ZeitErfKonfiguration
         Me.cmbUndefZKST.Size = New System.Drawing.Size(62, 21)
         Me.cmbUndefZKST.TabIndex = 17
         Me.cmbUndefZKST.Tag = "ZeitErfVorgabenMain"
-        Me.cmbUndefZKST.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.cboValue
+        Me.cmbUndefZKST.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbUndefZKST.VorgabeDefaultValue = Nothing
         Me.cmbUndefZKST.VorgabeInfoText = Nothing
         Me.cmbUndefZKST.VorgabeKey = "ZF_Sonsigezeit_KST"
         Me.cmbUndefZKST.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.cmbUndefZKST.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.cmbUndefZKST.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'cmbArbZLa
         '
@@ -1388,12 +1388,12 @@ Partial Public Class ZeitErfKonfiguration
         Me.cmbArbZLa.Size = New System.Drawing.Size(62, 21)
         Me.cmbArbZLa.TabIndex = 16
         Me.cmbArbZLa.Tag = "ZeitErfVorgabenMain"
-        Me.cmbArbZLa.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.cboValue
+        Me.cmbArbZLa.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbArbZLa.VorgabeDefaultValue = Nothing
         Me.cmbArbZLa.VorgabeInfoText = Nothing
         Me.cmbArbZLa.VorgabeKey = "ZF_Arbeitszeit_Lohnart"
         Me.cmbArbZLa.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.cmbArbZLa.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.cmbArbZLa.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'cmbArbZKST
         '
@@ -1428,12 +1428,12 @@ Partial Public Class ZeitErfKonfiguration
         Me.cmbArbZKST.Size = New System.Drawing.Size(62, 21)
         Me.cmbArbZKST.TabIndex = 15
         Me.cmbArbZKST.Tag = "ZeitErfVorgabenMain"
-        Me.cmbArbZKST.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.cboValue
+        Me.cmbArbZKST.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbArbZKST.VorgabeDefaultValue = Nothing
         Me.cmbArbZKST.VorgabeInfoText = Nothing
         Me.cmbArbZKST.VorgabeKey = "ZF_Arbeitszeit_KST"
         Me.cmbArbZKST.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.cmbArbZKST.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.cmbArbZKST.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'cmbAnfahrZLa
         '
@@ -1468,12 +1468,12 @@ Partial Public Class ZeitErfKonfiguration
         Me.cmbAnfahrZLa.Size = New System.Drawing.Size(62, 21)
         Me.cmbAnfahrZLa.TabIndex = 14
         Me.cmbAnfahrZLa.Tag = "ZeitErfVorgabenMain"
-        Me.cmbAnfahrZLa.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.cboValue
+        Me.cmbAnfahrZLa.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbAnfahrZLa.VorgabeDefaultValue = Nothing
         Me.cmbAnfahrZLa.VorgabeInfoText = Nothing
         Me.cmbAnfahrZLa.VorgabeKey = "ZF_Anfahrtszeit_Lohnart"
         Me.cmbAnfahrZLa.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.cmbAnfahrZLa.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.cmbAnfahrZLa.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'lblUndefZeit
         '
@@ -1558,12 +1558,12 @@ Partial Public Class ZeitErfKonfiguration
         Me.cmbAnfahrZKST.Size = New System.Drawing.Size(62, 21)
         Me.cmbAnfahrZKST.TabIndex = 13
         Me.cmbAnfahrZKST.Tag = "ZeitErfVorgabenMain"
-        Me.cmbAnfahrZKST.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.cboValue
+        Me.cmbAnfahrZKST.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbAnfahrZKST.VorgabeDefaultValue = Nothing
         Me.cmbAnfahrZKST.VorgabeInfoText = Nothing
         Me.cmbAnfahrZKST.VorgabeKey = "ZF_Anfahrtszeit_KST"
         Me.cmbAnfahrZKST.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.cmbAnfahrZKST.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.cmbAnfahrZKST.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanGroupBox4
         '
@@ -1616,7 +1616,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkTomTomStundenRunden.VorgabeInfoText = Nothing
         Me.chkTomTomStundenRunden.VorgabeKey = "chkTomTomStundenRunden"
         Me.chkTomTomStundenRunden.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkTomTomStundenRunden.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkTomTomStundenRunden.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkTomTomÜberstundenBuchen
         '
@@ -1632,7 +1632,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkTomTomÜberstundenBuchen.VorgabeInfoText = Nothing
         Me.chkTomTomÜberstundenBuchen.VorgabeKey = "chkTomTomÜberstundenBuchen"
         Me.chkTomTomÜberstundenBuchen.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkTomTomÜberstundenBuchen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkTomTomÜberstundenBuchen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanGroupBox3
         '
@@ -1685,7 +1685,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkTomTomZeitenAkt.VorgabeInfoText = Nothing
         Me.chkTomTomZeitenAkt.VorgabeKey = "chkTomTomZeitenAkt"
         Me.chkTomTomZeitenAkt.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkTomTomZeitenAkt.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkTomTomZeitenAkt.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkTomTomVonBisAusblenden
         '
@@ -1701,7 +1701,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkTomTomVonBisAusblenden.VorgabeInfoText = Nothing
         Me.chkTomTomVonBisAusblenden.VorgabeKey = "chkTomTomVonBisAusblenden"
         Me.chkTomTomVonBisAusblenden.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkTomTomVonBisAusblenden.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkTomTomVonBisAusblenden.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanGroupBox2
         '
@@ -1742,7 +1742,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkTomTomAufträgeAutom.VorgabeInfoText = Nothing
         Me.chkTomTomAufträgeAutom.VorgabeKey = "chkTomTomAufträgeAutom"
         Me.chkTomTomAufträgeAutom.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkTomTomAufträgeAutom.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkTomTomAufträgeAutom.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'VGBStundenrundung
         '
@@ -1766,7 +1766,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.VGBStundenrundung.VorgabeKey = "grpTomTomStundenrundung"
         Me.VGBStundenrundung.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
         Me.VGBStundenrundung.VorgabeSelectedValue = -1
-        Me.VGBStundenrundung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.VGBStundenrundung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'lblRundungVoll
         '
@@ -1861,7 +1861,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.VorgabeRadGroup1.VorgabeKey = "grpTomTomModus"
         Me.VorgabeRadGroup1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
         Me.VorgabeRadGroup1.VorgabeSelectedValue = -1
-        Me.VorgabeRadGroup1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.VorgabeRadGroup1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'lblAllgMobileZF
         '
@@ -2028,12 +2028,12 @@ Partial Public Class ZeitErfKonfiguration
         Me.cmbAuslöseLohnart.Size = New System.Drawing.Size(62, 21)
         Me.cmbAuslöseLohnart.TabIndex = 17
         Me.cmbAuslöseLohnart.Tag = "ZeitErfVorgabenMain"
-        Me.cmbAuslöseLohnart.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.cboValue
+        Me.cmbAuslöseLohnart.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbAuslöseLohnart.VorgabeDefaultValue = Nothing
         Me.cmbAuslöseLohnart.VorgabeInfoText = Nothing
         Me.cmbAuslöseLohnart.VorgabeKey = "cboAuslöseLohnart"
         Me.cmbAuslöseLohnart.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.cmbAuslöseLohnart.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.cmbAuslöseLohnart.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'lblAuslöseKST
         '
@@ -2078,12 +2078,12 @@ Partial Public Class ZeitErfKonfiguration
         Me.cmbAuslöseKST.Size = New System.Drawing.Size(62, 21)
         Me.cmbAuslöseKST.TabIndex = 16
         Me.cmbAuslöseKST.Tag = "ZeitErfVorgabenMain"
-        Me.cmbAuslöseKST.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.cboValue
+        Me.cmbAuslöseKST.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbAuslöseKST.VorgabeDefaultValue = Nothing
         Me.cmbAuslöseKST.VorgabeInfoText = Nothing
         Me.cmbAuslöseKST.VorgabeKey = "cboAuslöseKST"
         Me.cmbAuslöseKST.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.cmbAuslöseKST.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.cmbAuslöseKST.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'VorgabeRadGroup2
         '
@@ -2109,7 +2109,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.VorgabeRadGroup2.VorgabeKey = "Regie_Stunden_Vorgabe"
         Me.VorgabeRadGroup2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Sonstige
         Me.VorgabeRadGroup2.VorgabeSelectedValue = -1
-        Me.VorgabeRadGroup2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.VorgabeRadGroup2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'lblRechText
         '
@@ -2202,7 +2202,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.txtRechText.VorgabeInfoText = Nothing
         Me.txtRechText.VorgabeKey = "Regie_Stunden_Text"
         Me.txtRechText.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.txtRechText.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.txtRechText.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanGroupBox5
         '
@@ -2348,7 +2348,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.txtDiffBeiBlockbuchung.VorgabeInfoText = Nothing
         Me.txtDiffBeiBlockbuchung.VorgabeKey = "txtDiffBeiBlockbuchung"
         Me.txtDiffBeiBlockbuchung.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.txtDiffBeiBlockbuchung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.txtDiffBeiBlockbuchung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'lblDiffBeiBlockbuchung1
         '
@@ -2375,7 +2375,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkKeineMeldungBeiKÜ.VorgabeInfoText = Nothing
         Me.chkKeineMeldungBeiKÜ.VorgabeKey = "chkKeineMeldungBeiKÜ"
         Me.chkKeineMeldungBeiKÜ.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkKeineMeldungBeiKÜ.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkKeineMeldungBeiKÜ.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkLöschWarnung
         '
@@ -2391,7 +2391,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkLöschWarnung.VorgabeInfoText = Nothing
         Me.chkLöschWarnung.VorgabeKey = "chkLöschWarnung"
         Me.chkLöschWarnung.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkLöschWarnung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkLöschWarnung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkZeitüberschneidungNichtZulassen
         '
@@ -2407,7 +2407,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkZeitüberschneidungNichtZulassen.VorgabeInfoText = Nothing
         Me.chkZeitüberschneidungNichtZulassen.VorgabeKey = "chkZeitüberschneidungNichtZulassen"
         Me.chkZeitüberschneidungNichtZulassen.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkZeitüberschneidungNichtZulassen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkZeitüberschneidungNichtZulassen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkKolonneNurBeiSelbenAZModellBuchen
         '
@@ -2423,7 +2423,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkKolonneNurBeiSelbenAZModellBuchen.VorgabeInfoText = Nothing
         Me.chkKolonneNurBeiSelbenAZModellBuchen.VorgabeKey = "chkKolonneNurBeiSelbenAZModellBuchen"
         Me.chkKolonneNurBeiSelbenAZModellBuchen.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkKolonneNurBeiSelbenAZModellBuchen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkKolonneNurBeiSelbenAZModellBuchen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkKSTundLAfürÜstd
         '
@@ -2439,7 +2439,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkKSTundLAfürÜstd.VorgabeInfoText = Nothing
         Me.chkKSTundLAfürÜstd.VorgabeKey = "chkKSTundLAfürÜstd"
         Me.chkKSTundLAfürÜstd.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkKSTundLAfürÜstd.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkKSTundLAfürÜstd.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkAuswahlAufklappen
         '
@@ -2455,7 +2455,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkAuswahlAufklappen.VorgabeInfoText = Nothing
         Me.chkAuswahlAufklappen.VorgabeKey = "chkAuswahlAufklappen"
         Me.chkAuswahlAufklappen.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkAuswahlAufklappen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkAuswahlAufklappen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkZeitenInKÜ
         '
@@ -2471,7 +2471,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.chkZeitenInKÜ.VorgabeInfoText = Nothing
         Me.chkZeitenInKÜ.VorgabeKey = "chkZeitenInKÜ"
         Me.chkZeitenInKÜ.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.chkZeitenInKÜ.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Classic
+        Me.chkZeitenInKÜ.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'TabPage4
         '
@@ -2515,7 +2515,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.cbBuchungenJahr.VorgabeInfoText = Nothing
         Me.cbBuchungenJahr.VorgabeKey = "AnzBuchungenJahrAktiv"
         Me.cbBuchungenJahr.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.cbBuchungenJahr.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Meldung
+        Me.cbBuchungenJahr.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'NUDJahreBuchung
         '
@@ -2582,7 +2582,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.VorgabeCheckBox1.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox1.VorgabeKey = "chkExportSofortVorschau"
         Me.VorgabeCheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Meldung
+        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label2
         '
@@ -2608,7 +2608,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.VorgabeCheckBox32.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox32.VorgabeKey = "chkFilterEingrSpeichern"
         Me.VorgabeCheckBox32.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Allgemein
-        Me.VorgabeCheckBox32.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Meldung
+        Me.VorgabeCheckBox32.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label57
         '
@@ -2664,7 +2664,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.VorgabeCheckBox29.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox29.VorgabeKey = "chkMonatsabschluß"
         Me.VorgabeCheckBox29.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Sonstige
-        Me.VorgabeCheckBox29.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Meldung
+        Me.VorgabeCheckBox29.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'VorgabeCheckBox30
         '
@@ -2680,7 +2680,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.VorgabeCheckBox30.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox30.VorgabeKey = "chkAktuelleZeiten"
         Me.VorgabeCheckBox30.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Sonstige
-        Me.VorgabeCheckBox30.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Meldung
+        Me.VorgabeCheckBox30.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'VorgabeCheckBox31
         '
@@ -2696,7 +2696,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.VorgabeCheckBox31.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox31.VorgabeKey = "chkProjektInfo"
         Me.VorgabeCheckBox31.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Sonstige
-        Me.VorgabeCheckBox31.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Meldung
+        Me.VorgabeCheckBox31.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'ZeitErfKonfiguration
         '
@@ -2708,7 +2708,7 @@ Partial Public Class ZeitErfKonfiguration
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = -35
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ZeiterfVorgabenMain
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfEinstellungen
         Me.Text = "ZeitErfVorgabenMain"
         Me.TabControl1.ResumeLayout(False)
         Me.TabPage1.ResumeLayout(False)

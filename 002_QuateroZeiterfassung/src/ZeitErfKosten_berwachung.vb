@@ -155,12 +155,12 @@ Public Class ZeitErfKostenüberwachung
       ' ProjektNr here is the class property, while Kostenstelle is the parameter, which hides the
       ' property of the same name.
       If ProjektNr = "" Then
-        EvrovanMsgBox.Show("Buchen eines Satzes ohne Projektnummer nicht möglich!", EvrovanMsgBoxStyle.OkOnly)
+        EvrovanMsgBox.Show("Buchen eines Satzes ohne Projektnummer nicht möglich!", EvrovanMsgBoxStyle.ButtonOKOnly)
         Return 0
       End If
 
       If Kostenstelle = "" Then
-        EvrovanMsgBox.Show("Buchen ohne Kostenstelle nicht möglich!", EvrovanMsgBoxStyle.OkOnly)
+        EvrovanMsgBox.Show("Buchen ohne Kostenstelle nicht möglich!", EvrovanMsgBoxStyle.ButtonOKOnly)
         Return 0
       End If
 

@@ -356,7 +356,7 @@ Partial Class ZeitErfListDruck
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = -146
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Zeiterfassung_Listendruck
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfListenDrucken
         Me.Text = "ZeitErfListDruck"
         Me.sgbListenzusstell.ResumeLayout(False)
         Me.sgbListenzusstell.PerformLayout()

@@ -379,7 +379,7 @@ Public Class ZeitErfListDruck
 
         ' The access check runs before anything else, so a user without the right gets no
         ' validation messages.
-        If ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Listen_Zeiterfassung, True) = False Then Exit Sub
+        If ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.ArbeitszeitenAusdrucke, True) = False Then Exit Sub
 
         Try
             Cursor.Current = Cursors.WaitCursor
@@ -396,13 +396,13 @@ Public Class ZeitErfListDruck
 
                 If cbTageseingr.Visible And cbTageseingr.Checked Then 'Zeitraum - Von
                     If txtEingrVon.Text.Equals("") Then
-                        EvrovanMsgBox.Show("Es wurde kein Von-Datum angegeben", EvrovanMsgBoxStyle.Informational, "Kein Datum")
+                        EvrovanMsgBox.Show("Es wurde kein Von-Datum angegeben", EvrovanMsgBoxStyle.PictureInformation, "Kein Datum")
                         txtEingrVon.Focus()
                         txtEingrVon.SelectAll()
                         Exit Sub
                     End If
                     If IsDate(txtEingrVon.Text) = False Then
-                        EvrovanMsgBox.Show("Bei dem eingegebenem Format handelt es sich um kein gültiges Datumsformat.", EvrovanMsgBoxStyle.Informational, "Falsches Format")
+                        EvrovanMsgBox.Show("Bei dem eingegebenem Format handelt es sich um kein gültiges Datumsformat.", EvrovanMsgBoxStyle.PictureInformation, "Falsches Format")
                         txtEingrVon.Focus()
                         txtEingrVon.SelectAll()
                         Exit Sub
@@ -410,13 +410,13 @@ Public Class ZeitErfListDruck
 
                     'Zeitraum - Bis
                     If txtEingrBis.Text.Equals("") Then
-                        EvrovanMsgBox.Show("Es wurde kein Bis-Datum angegeben", EvrovanMsgBoxStyle.Informational, "Kein Datum")
+                        EvrovanMsgBox.Show("Es wurde kein Bis-Datum angegeben", EvrovanMsgBoxStyle.PictureInformation, "Kein Datum")
                         txtEingrBis.Focus()
                         txtEingrBis.SelectAll()
                         Exit Sub
                     End If
                     If IsDate(txtEingrBis.Text) = False Then
-                        EvrovanMsgBox.Show("Bei dem eingegebenem Format handelt es sich um kein gültiges Datumsformat.", EvrovanMsgBoxStyle.Informational, "Falsches Format")
+                        EvrovanMsgBox.Show("Bei dem eingegebenem Format handelt es sich um kein gültiges Datumsformat.", EvrovanMsgBoxStyle.PictureInformation, "Falsches Format")
                         txtEingrBis.Focus()
                         txtEingrBis.SelectAll()
                         Exit Sub
@@ -424,7 +424,7 @@ Public Class ZeitErfListDruck
 
                     'Zeitraum - Vergleich der Datn
                     If CDate(txtEingrVon.Text) > CDate(txtEingrBis.Text) Then
-                        EvrovanMsgBox.Show("Das Von-Datum liegt hinter dem Bis-Datum.", EvrovanMsgBoxStyle.Informational, "Von-Datum später als Bis-Datum")
+                        EvrovanMsgBox.Show("Das Von-Datum liegt hinter dem Bis-Datum.", EvrovanMsgBoxStyle.PictureInformation, "Von-Datum später als Bis-Datum")
                         txtEingrVon.Focus()
                         txtEingrVon.SelectAll()
                         Exit Sub
@@ -433,7 +433,7 @@ Public Class ZeitErfListDruck
                 ElseIf cbTageseingr.Visible And Not cbTageseingr.Checked Then 'Monat/Jahr
 
                     If deMonatJahr.Text.Equals("") Then
-                        EvrovanMsgBox.Show("Es wurde kein Monat ausgewählt.", EvrovanMsgBoxStyle.Informational, "Kein Monat")
+                        EvrovanMsgBox.Show("Es wurde kein Monat ausgewählt.", EvrovanMsgBoxStyle.PictureInformation, "Kein Monat")
                         deMonatJahr.Focus()
                         deMonatJahr.SelectAll()
                         Exit Sub
@@ -459,7 +459,7 @@ Public Class ZeitErfListDruck
 
 
                 If blnCheckMitarbeiterLeer Then
-                    EvrovanMsgBox.Show("Es wurde kein Mitarbeiter ausgewählt.", EvrovanMsgBoxStyle.Informational, "Kein Mitarbeiter")
+                    EvrovanMsgBox.Show("Es wurde kein Mitarbeiter ausgewählt.", EvrovanMsgBoxStyle.PictureInformation, "Kein Mitarbeiter")
 
                     If cbListenausw.SelectedIndex = 1 Or cbListenausw.SelectedIndex = 2 Then
                         If Not IsNothing(DGRV_KST_LA) Then
@@ -475,9 +475,9 @@ Public Class ZeitErfListDruck
 
                 If blnCheckKostenstelleLohnartLeer Then
                     If cbListenausw.SelectedIndex = 1 Then
-                        EvrovanMsgBox.Show("Es wurde keine Kostenstelle ausgewählt.", EvrovanMsgBoxStyle.Informational, "Kein Kostenstelle")
+                        EvrovanMsgBox.Show("Es wurde keine Kostenstelle ausgewählt.", EvrovanMsgBoxStyle.PictureInformation, "Kein Kostenstelle")
                     ElseIf cbListenausw.SelectedIndex = 2 Then
-                        EvrovanMsgBox.Show("Es wurde keine Lohnart ausgewählt.", EvrovanMsgBoxStyle.Informational, "Kein Lohnart")
+                        EvrovanMsgBox.Show("Es wurde keine Lohnart ausgewählt.", EvrovanMsgBoxStyle.PictureInformation, "Kein Lohnart")
                     End If
                     If Not IsNothing(DGRV_KST_LA) Then
                         DGRV_KST_LA.DGRV_KST_LA.FocusAuswahlGrid()

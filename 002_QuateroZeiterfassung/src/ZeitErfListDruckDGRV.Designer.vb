@@ -114,7 +114,7 @@ Partial Class ZeitErfListDruckDGRV
         Me.dgrvAuswahl.EvrovanDGVEditColumns = Nothing
         Me.dgrvAuswahl.EvrovanDGVFlackerfreiZeichnen = true
         Me.dgrvAuswahl.EvrovanDGVRegistryKey = ""
-        Me.dgrvAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.ColumnOrder
+        Me.dgrvAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.dgrvAuswahl.TabIndex = 25
         '
         'auNummer
@@ -161,7 +161,7 @@ Partial Class ZeitErfListDruckDGRV
         Me.dgrvZurVerf.EvrovanDGVEditColumns = Nothing
         Me.dgrvZurVerf.EvrovanDGVFlackerfreiZeichnen = true
         Me.dgrvZurVerf.EvrovanDGVRegistryKey = ""
-        Me.dgrvZurVerf.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.ColumnOrder
+        Me.dgrvZurVerf.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.dgrvZurVerf.TabIndex = 24
         '
         'zaNummer

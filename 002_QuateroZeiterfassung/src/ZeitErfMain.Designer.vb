@@ -253,8 +253,8 @@ Partial Class ZeitErfMain
     Me.EvrovanFormBackupLeft = 15
     Me.EvrovanFormBackupTop = 15
     Me.EvrovanFormHilfeAktiviert = True
-    Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErf_Main
-    Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.None
+    Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Zeiterfassung
+    Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
     Me.Text = "Zeiterfassung"
     Me.Menue.ResumeLayout(False)
     Me.Menue.PerformLayout()

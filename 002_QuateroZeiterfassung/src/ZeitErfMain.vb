@@ -56,22 +56,22 @@ Public Class ZeitErfMain
   ''' -5.
   ''' </summary>
   Private Shared Function ZeiterfFreigeschalten(ByRef intZeitErf_Lizenz As Integer) As Boolean
-    If Basis.Registrierung.SubModulFreigeschalten(SubModule.Zeiterfassung_Unbegrenzt, False) Then
+    If Basis.Registrierung.SubModulFreigeschalten(Basis.Registrierung.Modul.Zeiterfassung_UnbegrenztUser, False) Then
       intZeitErf_Lizenz = 99
       Return True
-    ElseIf Basis.Registrierung.SubModulFreigeschalten(SubModule.Zeiterfassung_75x, False) Then
+    ElseIf Basis.Registrierung.SubModulFreigeschalten(Basis.Registrierung.Modul.Zeiterfassung_75User, False) Then
       intZeitErf_Lizenz = 75
       Return True
-    ElseIf Basis.Registrierung.SubModulFreigeschalten(SubModule.Zeiterfassung_50x, False) Then
+    ElseIf Basis.Registrierung.SubModulFreigeschalten(Basis.Registrierung.Modul.Zeiterfassung_50User, False) Then
       intZeitErf_Lizenz = 50
       Return True
-    ElseIf Basis.Registrierung.SubModulFreigeschalten(SubModule.Zeiterfassung_20x, False) Then
+    ElseIf Basis.Registrierung.SubModulFreigeschalten(Basis.Registrierung.Modul.Zeiterfassung_20User, False) Then
       intZeitErf_Lizenz = 20
       Return True
-    ElseIf Basis.Registrierung.SubModulFreigeschalten(SubModule.Zeiterfassung_10x, False) Then
+    ElseIf Basis.Registrierung.SubModulFreigeschalten(Basis.Registrierung.Modul.Zeiterfassung_10User, False) Then
       intZeitErf_Lizenz = 10
       Return True
-    ElseIf Basis.Registrierung.SubModulFreigeschalten(SubModule.Zeiterfassung_5x, False) Then
+    ElseIf Basis.Registrierung.SubModulFreigeschalten(Basis.Registrierung.Modul.Zeiterfassung_5User, False) Then
       intZeitErf_Lizenz = 5
       Return True
     Else
@@ -88,7 +88,7 @@ Public Class ZeitErfMain
     If Not UtilString.IsStringLeer(MobileZeiterfassungApp.Allgemein.ZFAppAustauschProvider.GetPWD) Then
       btnMobileZE.Visible = True
     End If
-    deleteOldLogs(90)
+    ZeitErfAllgemein.deleteOldLogs(90)
     ' Add any initialization after the InitializeComponent() call.
   End Sub
 
@@ -105,7 +105,7 @@ Public Class ZeitErfMain
       ' starts btnBuchung checked.
       Dim objSubForm As New ZeitErfBuchungen(Me)
       Me.SubMain.SubForm = objSubForm
-      Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErf_Buchungen
+      Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfBuchungen
       ' This value must match the type of SubMain.SubForm. FormClosing and AktCurrentSubForm cast
       ' the sub form according to it.
       objZeitErfSubForm = ZeitErfSubForm.Buchungen
@@ -124,7 +124,7 @@ Public Class ZeitErfMain
         Dim ProgLog As New ZeitErfProglogList()
         ProgLog.ShowDialog()
       Else
-        Basis.Vorgaben.ProgramOptionsAufruf.OpenProgramOptions("Zeiterfassung", "", "", "", True, Nothing, Basis.Vorgaben.ProgramOptionsNavBaum.Zeiterfassung)
+        Basis.Vorgaben.ProgramOptionsAufruf.OpenProgramOptions("Zeiterfassung", "", "", "", True, Nothing, Basis.Vorgaben.ProgramOptionsNavBaum.Evrovan)
       End If
       ' Reloads the bookings view after the dialog closes, because settings may have changed. Only
       ' the bookings view is refreshed.
@@ -158,7 +158,7 @@ Public Class ZeitErfMain
 
       Dim objSubForm As New ZeitErfBuchungen(Me)
       Me.SubMain.SubForm = objSubForm
-      Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErf_Buchungen
+      Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfBuchungen
 
       objZeitErfSubForm = ZeitErfSubForm.Buchungen
       CheckMenu(1)
@@ -177,7 +177,7 @@ Public Class ZeitErfMain
 
       Dim objSubForm As New ZeitErfImport
       Me.SubMain.SubForm = objSubForm
-      Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErf_Import
+      Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfZeitenImport
 
 
       objZeitErfSubForm = ZeitErfSubForm.Import
@@ -193,7 +193,7 @@ Public Class ZeitErfMain
   Private Sub btnMonatsabschluss_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMonatsabschluss.Click
     ' The permission is checked before the cursor changes. When access is denied, the current view
     ' stays.
-    If Not Basis.ZugriffRecht.Berechtigt(Basis.ZugriffRecht.ZurgriffsRechtTyp.Zeit_Monatsabschluss, True) Then
+    If Not Basis.ZugriffRecht.Berechtigt(Basis.ZugriffRecht.ZurgriffsRechtTyp.ArbeitszeitenAbschluss, True) Then
       Exit Sub
     End If
 
@@ -203,7 +203,7 @@ Public Class ZeitErfMain
 
       Dim objSubForm As New Monatsabschluss(Me)
       Me.SubMain.SubForm = objSubForm
-      Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErf_Monatsabschluss
+      Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfMonatsabschluss
 
       objZeitErfSubForm = ZeitErfSubForm.Moatsabschluss
       CheckMenu(4)
@@ -221,7 +221,7 @@ Public Class ZeitErfMain
 
       Dim objSubForm As New Velbefen.VelbefenMain()
       Me.SubMain.SubForm = objSubForm
-      Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErf_VelbeFen
+      Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfEvrovanCloud
 
       objZeitErfSubForm = ZeitErfSubForm.EvrovanCloud
       CheckMenu(5)
@@ -241,7 +241,7 @@ Public Class ZeitErfMain
 
       Dim objSubForm As New MobileZeiten(MobileZEProvider)
       Me.SubMain.SubForm = objSubForm
-      Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErf_MobileZeiten
+      Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfMobileZeiten
 
       objZeitErfSubForm = ZeitErfSubForm.Mobile
       CheckMenu(6)
@@ -261,7 +261,7 @@ Public Class ZeitErfMain
 
       Dim objSubForm As New ZeitErfExport
       Me.SubMain.SubForm = objSubForm
-      Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErf_Export
+      Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfZeitenExport
 
       objZeitErfSubForm = ZeitErfSubForm.Export
       CheckMenu(8)
@@ -279,7 +279,7 @@ Public Class ZeitErfMain
 
       Dim objSubForm As New ZeitErfListDruck
       Me.SubMain.SubForm = objSubForm
-      Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErf_ListenDrucken
+      Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfListenDrucken
 
       objZeitErfSubForm = ZeitErfSubForm.Export
       CheckMenu(9)
@@ -299,7 +299,7 @@ Public Class ZeitErfMain
 
       Dim objSubForm As New ZeitErfSollIstMain(Me)
       Me.SubMain.SubForm = objSubForm
-      Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErf_SollIst
+      Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.ZeitErfSollIst
 
       objZeitErfSubForm = ZeitErfSubForm.SollIst
       CheckMenu(10)
@@ -315,8 +315,8 @@ Public Class ZeitErfMain
       Cursor.Current = Cursors.AppStarting
       ' When the number is not found, for example -1 on first use, the address list is opened
       ' instead.
-      If Adresse.Exists(PersonalNr, AdrGruppe.Mitarbeiter) Then
-        Basis.App.AccessApplication.Run("ShowAdresse", PersonalNr, AdrGruppe.Mitarbeiter)
+      If Adresse.Exists(PersonalNr, AdrGruppe.Personal) Then
+        Basis.App.AccessApplication.Run("ShowAdresse", PersonalNr, AdrGruppe.Personal)
       Else
         Basis.App.AccessApplication.Run("OpenAdressen", 4)
       End If

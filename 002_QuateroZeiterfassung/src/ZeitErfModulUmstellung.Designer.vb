@@ -124,7 +124,7 @@ Partial Class ZeitErfModulUmstellung
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Zeiterfassung_Modul
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Zeiterfassung
         Me.Text = "ZeitErfModulUmstellung"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()

@@ -12,7 +12,7 @@ Imports Quatero.Basis
 Public Class ZeitErfModulUmstellung
     Inherits VorgabeForm
     Private Property NeueZeiterfassung As Boolean
-    Private _UmstellungForm As ZeitErfModulUmstellungInfo
+    Private _UmstellungForm As ZeitErfUmstellungInfo
 
     Private Sub Me_Loading(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Vorgaben aktualisieren

@@ -264,7 +264,7 @@ Partial Class ZeitErfProglogList
         Me.grdVorschau.EvrovanDGVEnableFilter = True
         Me.grdVorschau.EvrovanDGVFlackerfreiZeichnen = True
         Me.grdVorschau.EvrovanDGVRegistryKey = "EvrovanForm_GridBuchungen"
-        Me.grdVorschau.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdVorschau.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdVorschau.EvrovanDGVStyle = True
         Me.grdVorschau.TabIndex = 2
         '

@@ -97,7 +97,7 @@ Partial Class ZeitErfSollIst
         Me.GridSollIst.EvrovanDGVEditColumns = Nothing
         Me.GridSollIst.EvrovanDGVFlackerfreiZeichnen = True
         Me.GridSollIst.EvrovanDGVRegistryKey = "EvrovanForm_GridSollIst"
-        Me.GridSollIst.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.GridSollIst.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.GridSollIst.EvrovanDGVStyle = True
         Me.GridSollIst.TabIndex = 0
         '

@@ -34,7 +34,7 @@ Public Class ZeitErfSollIstClass
             ' The day before the same day next month; started from the first, this is the
             ' month's last day. Example: 1 Feb 2024 plus one month is 1 Mar 2024, minus one
             ' day is 29 Feb, so 29.
-            dayCount = (Day(DateAdd(DateInterval.Day, -1,
+            dayCount = (Microsoft.VisualBasic.Day(DateAdd(DateInterval.Day, -1,
                                     DateAdd(DateInterval.Month,
                                             1,
                                             dtmTime))))
@@ -55,7 +55,7 @@ Public Class ZeitErfSollIstClass
         ' the procedure.
         dtAnfang = Date.Parse(DatumMin.Year & "-" & DatumMin.Month & "-" & DatumMin.Day)
 
-        Return ZeitErfSollIstClass.LoadSollIst(Mitarbeiter, EnumAdrGr.Mitarbeiter, dtAnfang, False, feiertage)
+        Return ZeitErfSollIstClass.LoadSollIst(Mitarbeiter, Quatero.Adressen.Allgemein.AdrGruppe.Personal, dtAnfang, False, feiertage)
     End Function
 
     Public Shared Function LoadSollIst(ByVal AdrNr As Integer, AdrGr As Integer, ByVal Datum As Date, ByVal InclMulti As Boolean, ByVal feiertage As Feiertag) As DataTable
@@ -68,7 +68,7 @@ Public Class ZeitErfSollIstClass
             Dim bFeiertagBezahlen As Boolean
             ' The paid-holiday flag is always read from group 4, whatever AdrGr holds. A
             ' missing value goes through NZ before the Boolean conversion.
-            bFeiertagBezahlen = NZ(ZeitErfConnect.SqlConnector.GetOneValue("Select FeiertageBezahlen FROM ZF_Personal_SollArbeitszeiten WHERE AdrGruppe = 4 AND AdrNummer = " & AdrNr))
+            bFeiertagBezahlen = Quatero.Basis.Datentypen.UtilBool.NZ(ZeitErfConnect.SqlConnector.GetOneValue("Select FeiertageBezahlen FROM ZF_Personal_SollArbeitszeiten WHERE AdrGruppe = 4 AND AdrNummer = " & AdrNr))
 
             Dim DaysOfMonth As Integer = GetDaysOfMonth(Datum)
             Dim MySqlCommand As New SqlCommand

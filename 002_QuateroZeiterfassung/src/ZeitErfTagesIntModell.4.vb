@@ -180,7 +180,7 @@ Partial Public Class ZeitErfTagesIntModell
                     ZEArbeitszeiten.TiAbbrechen()
                 End If
                 ' The confirmation appears only while the regular-hours fields are editable.
-                If txtBeginn.Enabled Then EvrovanMsgBox.Show("Alle eingetragenen Zeiten dieses Profils sind stimmig.", EvrovanMsgBoxStyle.OkOnly, "Hinweis")
+                If txtBeginn.Enabled Then EvrovanMsgBox.Show("Alle eingetragenen Zeiten dieses Profils sind stimmig.", EvrovanMsgBoxStyle.ButtonOKOnly, "Hinweis")
 
             ElseIf ModellRueckgabe = CheckAZModellRueckgabe.OhneBearbeiten Then
                 If Not ZEArbeitszeiten Is Nothing Then
@@ -224,7 +224,7 @@ Partial Public Class ZeitErfTagesIntModell
     ''' FormatException.
     ''' </summary>
     Private Shared Function SqlZahlOderNull(ByVal value As Object) As String
-        Dim text As String = Convert.ToString(NZ(value, "NULL"), CultureInfo.InvariantCulture)
+        Dim text As String = Convert.ToString(UtilString.NZ(value, "NULL"), CultureInfo.InvariantCulture)
         If text = "NULL" Then Return text
         Return Decimal.Parse(text, NumberStyles.Float, CultureInfo.InvariantCulture).ToString(CultureInfo.InvariantCulture)
     End Function

@@ -37,7 +37,7 @@ Partial Public Class ZeitErfTagesIntModell
         ' A duplicate date offers no way out, so the result is always Bearbeiten.
         If (intCount > 0) Then
             EvrovanMsgBox.Show("Unstimmigkeit im Tagesmodell vom " & lblDatum.Text & vbNewLine & "Das Datum: " & _
-                            lblDatum.Text & " wird schon verwendet bitte wählen " & "Sie ein anderes aus" & vbNewLine & "Bearbeiten wird fortgesetzt", EvrovanMsgBoxStyle.OkOnly, "Hinweis")
+                            lblDatum.Text & " wird schon verwendet bitte wählen " & "Sie ein anderes aus" & vbNewLine & "Bearbeiten wird fortgesetzt", EvrovanMsgBoxStyle.ButtonOKOnly, "Hinweis")
             cdeDatum.Focus()
             Return ZeitErfTagesIntModell.CheckAZModellRueckgabe.Bearbeiten
         ElseIf cdeDatum.Text = "" And IsDate(cdeDatum.Text) = False Then
@@ -47,49 +47,49 @@ Partial Public Class ZeitErfTagesIntModell
             ' Begin is converted with 0 and end with 24, so an end of 00:00 means the end of the
             ' day: 22:00 to 00:00 becomes 22 to 24 and passes. An empty begin is 0 and an empty
             ' end is 24, so an unfilled pair never reaches this branch.
-            If EvrovanMsgBox.Show("Unstimmigkeit im Tagesmodell vom " & lblDatum.Text & vbNewLine & "Die End-Zeit vom " & lblDatum.Text & " liegt vor der Beginn-Zeit." & vbNewLine & "Möchten Sie das Tagesmodell weiter bearbeiten?", EvrovanMsgBoxStyle.YesNo, "Bearbeiten", "Nicht bearbeiten", "Hinweis") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Unstimmigkeit im Tagesmodell vom " & lblDatum.Text & vbNewLine & "Die End-Zeit vom " & lblDatum.Text & " liegt vor der Beginn-Zeit." & vbNewLine & "Möchten Sie das Tagesmodell weiter bearbeiten?", EvrovanMsgBoxStyle.ButtonYesNo, "Bearbeiten", "Nicht bearbeiten", "Hinweis") = EvrovanMsgBoxResult.EvrovanYes Then
                 txtBeginn.Focus()
                 Return ZeitErfTagesIntModell.CheckAZModellRueckgabe.Bearbeiten
             Else
                 Return ZeitErfTagesIntModell.CheckAZModellRueckgabe.OhneBearbeiten
             End If
         ElseIf fktTimeToDec(NZ(txtÜ1B.Text), 0) > fktTimeToDec(NZ(txtÜ1E.Text), 24) Then
-            If EvrovanMsgBox.Show("Unstimmigkeit im Tagesmodell vom " & lblDatum.Text & vbNewLine & "Die End-Zeit vom " & lblDatum.Text & " (Ü1) liegt vor der Beginn-Zeit." & vbNewLine & "Möchten Sie das Tagesmodell weiter bearbeiten?", EvrovanMsgBoxStyle.YesNo, "Bearbeiten", "Nicht bearbeiten", "Hinweis") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Unstimmigkeit im Tagesmodell vom " & lblDatum.Text & vbNewLine & "Die End-Zeit vom " & lblDatum.Text & " (Ü1) liegt vor der Beginn-Zeit." & vbNewLine & "Möchten Sie das Tagesmodell weiter bearbeiten?", EvrovanMsgBoxStyle.ButtonYesNo, "Bearbeiten", "Nicht bearbeiten", "Hinweis") = EvrovanMsgBoxResult.EvrovanYes Then
                 txtÜ1B.Focus()
                 Return ZeitErfTagesIntModell.CheckAZModellRueckgabe.Bearbeiten
             Else
                 Return ZeitErfTagesIntModell.CheckAZModellRueckgabe.OhneBearbeiten
             End If
         ElseIf fktTimeToDec(NZ(txtÜ2B.Text), 0) > fktTimeToDec(NZ(txtÜ2E.Text), 24) Then
-            If EvrovanMsgBox.Show("Unstimmigkeit im Tagesmodell vom " & lblDatum.Text & vbNewLine & "Die End-Zeit vom " & lblDatum.Text & " (Ü2) liegt vor der Beginn-Zeit." & vbNewLine & "Möchten Sie das Tagesmodell weiter bearbeiten?", EvrovanMsgBoxStyle.YesNo, "Bearbeiten", "Nicht bearbeiten", "Hinweis") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Unstimmigkeit im Tagesmodell vom " & lblDatum.Text & vbNewLine & "Die End-Zeit vom " & lblDatum.Text & " (Ü2) liegt vor der Beginn-Zeit." & vbNewLine & "Möchten Sie das Tagesmodell weiter bearbeiten?", EvrovanMsgBoxStyle.ButtonYesNo, "Bearbeiten", "Nicht bearbeiten", "Hinweis") = EvrovanMsgBoxResult.EvrovanYes Then
                 txtÜ2B.Focus()
                 Return ZeitErfTagesIntModell.CheckAZModellRueckgabe.Bearbeiten
             Else
                 Return ZeitErfTagesIntModell.CheckAZModellRueckgabe.OhneBearbeiten
             End If
         ElseIf fktTimeToDec(NZ(txtÜ3B.Text), 0) > fktTimeToDec(NZ(txtÜ3E.Text), 24) Then
-            If EvrovanMsgBox.Show("Unstimmigkeit im Tagesmodell vom " & lblDatum.Text & vbNewLine & "Die End-Zeit vom " & lblDatum.Text & " (Ü3) liegt vor der Beginn-Zeit." & vbNewLine & "Möchten Sie das Tagesmodell weiter bearbeiten?", EvrovanMsgBoxStyle.YesNo, "Bearbeiten", "Nicht bearbeiten", "Hinweis") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Unstimmigkeit im Tagesmodell vom " & lblDatum.Text & vbNewLine & "Die End-Zeit vom " & lblDatum.Text & " (Ü3) liegt vor der Beginn-Zeit." & vbNewLine & "Möchten Sie das Tagesmodell weiter bearbeiten?", EvrovanMsgBoxStyle.ButtonYesNo, "Bearbeiten", "Nicht bearbeiten", "Hinweis") = EvrovanMsgBoxResult.EvrovanYes Then
                 txtÜ3B.Focus()
                 Return ZeitErfTagesIntModell.CheckAZModellRueckgabe.Bearbeiten
             Else
                 Return ZeitErfTagesIntModell.CheckAZModellRueckgabe.OhneBearbeiten
             End If
         ElseIf fktTimeToDec(NZ(txtÜ4B.Text), 0) > fktTimeToDec(NZ(txtÜ4E.Text), 24) Then
-            If EvrovanMsgBox.Show("Unstimmigkeit im Tagesmodell vom " & lblDatum.Text & vbNewLine & "Die End-Zeit vom " & lblDatum.Text & " (Ü4) liegt vor der Beginn-Zeit." & vbNewLine & "Möchten Sie das Tagesmodell weiter bearbeiten?", EvrovanMsgBoxStyle.YesNo, "Bearbeiten", "Nicht bearbeiten", "Hinweis") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Unstimmigkeit im Tagesmodell vom " & lblDatum.Text & vbNewLine & "Die End-Zeit vom " & lblDatum.Text & " (Ü4) liegt vor der Beginn-Zeit." & vbNewLine & "Möchten Sie das Tagesmodell weiter bearbeiten?", EvrovanMsgBoxStyle.ButtonYesNo, "Bearbeiten", "Nicht bearbeiten", "Hinweis") = EvrovanMsgBoxResult.EvrovanYes Then
                 txtÜ4B.Focus()
                 Return ZeitErfTagesIntModell.CheckAZModellRueckgabe.Bearbeiten
             Else
                 Return ZeitErfTagesIntModell.CheckAZModellRueckgabe.OhneBearbeiten
             End If
         ElseIf fktTimeToDec(NZ(txtÜ5B.Text), 0) > fktTimeToDec(NZ(txtÜ5E.Text), 24) Then
-            If EvrovanMsgBox.Show("Unstimmigkeit im Tagesmodell vom " & lblDatum.Text & vbNewLine & "Die End-Zeit vom " & lblDatum.Text & " (Ü5) liegt vor der Beginn-Zeit." & vbNewLine & "Möchten Sie das Tagesmodell weiter bearbeiten?", EvrovanMsgBoxStyle.YesNo, "Bearbeiten", "Nicht bearbeiten", "Hinweis") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Unstimmigkeit im Tagesmodell vom " & lblDatum.Text & vbNewLine & "Die End-Zeit vom " & lblDatum.Text & " (Ü5) liegt vor der Beginn-Zeit." & vbNewLine & "Möchten Sie das Tagesmodell weiter bearbeiten?", EvrovanMsgBoxStyle.ButtonYesNo, "Bearbeiten", "Nicht bearbeiten", "Hinweis") = EvrovanMsgBoxResult.EvrovanYes Then
                 txtÜ5B.Focus()
                 Return ZeitErfTagesIntModell.CheckAZModellRueckgabe.Bearbeiten
             Else
                 Return ZeitErfTagesIntModell.CheckAZModellRueckgabe.OhneBearbeiten
             End If
         ElseIf fktTimeToDec(NZ(txtÜ6B.Text), 0) > fktTimeToDec(NZ(txtÜ6E.Text), 24) Then
-            If EvrovanMsgBox.Show("Unstimmigkeit im Tagesmodell vom " & lblDatum.Text & vbNewLine & "Die End-Zeit vom " & lblDatum.Text & " (Ü6) liegt vor der Beginn-Zeit." & vbNewLine & "Möchten Sie das Tagesmodell weiter bearbeiten?", EvrovanMsgBoxStyle.YesNo, "Bearbeiten", "Nicht bearbeiten", "Hinweis") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Unstimmigkeit im Tagesmodell vom " & lblDatum.Text & vbNewLine & "Die End-Zeit vom " & lblDatum.Text & " (Ü6) liegt vor der Beginn-Zeit." & vbNewLine & "Möchten Sie das Tagesmodell weiter bearbeiten?", EvrovanMsgBoxStyle.ButtonYesNo, "Bearbeiten", "Nicht bearbeiten", "Hinweis") = EvrovanMsgBoxResult.EvrovanYes Then
                 txtÜ6B.Focus()
                 Return ZeitErfTagesIntModell.CheckAZModellRueckgabe.Bearbeiten
             Else
@@ -109,7 +109,7 @@ Partial Public Class ZeitErfTagesIntModell
             ' The total must equal 24 exactly, with no tolerance.
             If dblArbeitszeit <> 24 Then
                 If EvrovanMsgBox.Show("Unstimmigkeiten im Tagesmodell vom " & lblDatum.Text & vbNewLine & " Die Summe aller Pausen- und Arbeitszeiten " & "am " & _
-                                   lblDatum.Text & " muss 24 Stunden ergeben." & vbNewLine & " Möchten Sie das Tagesmodell weiter bearbeiten", EvrovanMsgBoxStyle.YesNo, "Bearbeiten", "Nicht bearbeiten", "Hinweis") = EvrovanMsgBoxResult.Yes Then
+                                   lblDatum.Text & " muss 24 Stunden ergeben." & vbNewLine & " Möchten Sie das Tagesmodell weiter bearbeiten", EvrovanMsgBoxStyle.ButtonYesNo, "Bearbeiten", "Nicht bearbeiten", "Hinweis") = EvrovanMsgBoxResult.EvrovanYes Then
                     ' After a wrong sum, focus always goes to the Ü1 begin field, whichever
                     ' interval is off.
                     txtÜ1B.Focus()
@@ -144,7 +144,7 @@ Partial Public Class ZeitErfTagesIntModell
             ' Minutes since midnight. CDate throws on text that is not a time. Example: '08:48'
             ' gives 528 minutes, and 528 / 60 = 8.8 hours. The split into whole and decimal parts
             ' below adds back to the same value before it is rounded to four decimals.
-            dblDecTime = DateDiff(DateInterval.Minute, "00:00", CDate(strTime))
+            dblDecTime = DateDiff(DateInterval.Minute, CDate("00:00"), CDate(strTime))
         End If
 
         ' die Tageszeit in Stunden berechnen

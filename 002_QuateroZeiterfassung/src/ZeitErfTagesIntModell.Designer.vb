@@ -186,7 +186,7 @@ Partial Class ZeitErfTagesIntModell
         Me.stbPause.EvrovanDataBoundProzentBox = False
         Me.stbPause.EvrovanFormatEnabled = True
         Me.stbPause.EvrovanFormatString = "#,##0.00"
-        Me.stbPause.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.stbPause.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.stbPause.EvrovanOnFocusCursorOnTextEnd = False
         Me.stbPause.EvrovanOnFocusTextSelected = False
         Me.stbPause.EvrovanProzentAusgabeAktivieren = False
@@ -204,7 +204,7 @@ Partial Class ZeitErfTagesIntModell
         Me.txtEnde.EvrovanDataBoundProzentBox = False
         Me.txtEnde.EvrovanFormatEnabled = True
         Me.txtEnde.EvrovanFormatString = "##:##00.00"
-        Me.txtEnde.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zeit
+        Me.txtEnde.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TimeValue
         Me.txtEnde.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtEnde.EvrovanOnFocusTextSelected = False
         Me.txtEnde.EvrovanProzentAusgabeAktivieren = False
@@ -222,7 +222,7 @@ Partial Class ZeitErfTagesIntModell
         Me.txtBeginn.EvrovanDataBoundProzentBox = False
         Me.txtBeginn.EvrovanFormatEnabled = True
         Me.txtBeginn.EvrovanFormatString = "##:##00.00"
-        Me.txtBeginn.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zeit
+        Me.txtBeginn.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TimeValue
         Me.txtBeginn.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBeginn.EvrovanOnFocusTextSelected = False
         Me.txtBeginn.EvrovanProzentAusgabeAktivieren = False
@@ -308,12 +308,12 @@ Partial Class ZeitErfTagesIntModell
         Me.mccbLohnartÜ4.SelectedValue = Nothing
         Me.mccbLohnartÜ4.Size = New System.Drawing.Size(59, 21)
         Me.mccbLohnartÜ4.TabIndex = 25
-        Me.mccbLohnartÜ4.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.mccbLohnartÜ4.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.mccbLohnartÜ4.VorgabeDefaultValue = Nothing
         Me.mccbLohnartÜ4.VorgabeInfoText = Nothing
         Me.mccbLohnartÜ4.VorgabeKey = Nothing
         Me.mccbLohnartÜ4.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.HKCU
-        Me.mccbLohnartÜ4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.None
+        Me.mccbLohnartÜ4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'mccbLohnartÜ2
         '
@@ -347,12 +347,12 @@ Partial Class ZeitErfTagesIntModell
         Me.mccbLohnartÜ2.SelectedValue = Nothing
         Me.mccbLohnartÜ2.Size = New System.Drawing.Size(59, 21)
         Me.mccbLohnartÜ2.TabIndex = 19
-        Me.mccbLohnartÜ2.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.mccbLohnartÜ2.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.mccbLohnartÜ2.VorgabeDefaultValue = Nothing
         Me.mccbLohnartÜ2.VorgabeInfoText = Nothing
         Me.mccbLohnartÜ2.VorgabeKey = Nothing
         Me.mccbLohnartÜ2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.HKCU
-        Me.mccbLohnartÜ2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.None
+        Me.mccbLohnartÜ2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'mccbLohnartÜ3
         '
@@ -386,12 +386,12 @@ Partial Class ZeitErfTagesIntModell
         Me.mccbLohnartÜ3.SelectedValue = Nothing
         Me.mccbLohnartÜ3.Size = New System.Drawing.Size(59, 21)
         Me.mccbLohnartÜ3.TabIndex = 22
-        Me.mccbLohnartÜ3.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.mccbLohnartÜ3.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.mccbLohnartÜ3.VorgabeDefaultValue = Nothing
         Me.mccbLohnartÜ3.VorgabeInfoText = Nothing
         Me.mccbLohnartÜ3.VorgabeKey = Nothing
         Me.mccbLohnartÜ3.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.HKCU
-        Me.mccbLohnartÜ3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.None
+        Me.mccbLohnartÜ3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'mccbLohnart
         '
@@ -425,12 +425,12 @@ Partial Class ZeitErfTagesIntModell
         Me.mccbLohnart.SelectedValue = Nothing
         Me.mccbLohnart.Size = New System.Drawing.Size(59, 21)
         Me.mccbLohnart.TabIndex = 13
-        Me.mccbLohnart.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.mccbLohnart.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.mccbLohnart.VorgabeDefaultValue = Nothing
         Me.mccbLohnart.VorgabeInfoText = Nothing
         Me.mccbLohnart.VorgabeKey = Nothing
         Me.mccbLohnart.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.HKCU
-        Me.mccbLohnart.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.None
+        Me.mccbLohnart.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'mccbLohnartÜ1
         '
@@ -464,12 +464,12 @@ Partial Class ZeitErfTagesIntModell
         Me.mccbLohnartÜ1.SelectedValue = Nothing
         Me.mccbLohnartÜ1.Size = New System.Drawing.Size(59, 21)
         Me.mccbLohnartÜ1.TabIndex = 16
-        Me.mccbLohnartÜ1.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.mccbLohnartÜ1.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.mccbLohnartÜ1.VorgabeDefaultValue = Nothing
         Me.mccbLohnartÜ1.VorgabeInfoText = Nothing
         Me.mccbLohnartÜ1.VorgabeKey = Nothing
         Me.mccbLohnartÜ1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.HKCU
-        Me.mccbLohnartÜ1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.None
+        Me.mccbLohnartÜ1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'mccbKstÜ4
         '
@@ -503,12 +503,12 @@ Partial Class ZeitErfTagesIntModell
         Me.mccbKstÜ4.SelectedValue = Nothing
         Me.mccbKstÜ4.Size = New System.Drawing.Size(59, 21)
         Me.mccbKstÜ4.TabIndex = 24
-        Me.mccbKstÜ4.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.mccbKstÜ4.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.mccbKstÜ4.VorgabeDefaultValue = Nothing
         Me.mccbKstÜ4.VorgabeInfoText = Nothing
         Me.mccbKstÜ4.VorgabeKey = Nothing
         Me.mccbKstÜ4.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.HKCU
-        Me.mccbKstÜ4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.None
+        Me.mccbKstÜ4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'mccbKstÜ2
         '
@@ -542,12 +542,12 @@ Partial Class ZeitErfTagesIntModell
         Me.mccbKstÜ2.SelectedValue = Nothing
         Me.mccbKstÜ2.Size = New System.Drawing.Size(59, 21)
         Me.mccbKstÜ2.TabIndex = 18
-        Me.mccbKstÜ2.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.mccbKstÜ2.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.mccbKstÜ2.VorgabeDefaultValue = Nothing
         Me.mccbKstÜ2.VorgabeInfoText = Nothing
         Me.mccbKstÜ2.VorgabeKey = Nothing
         Me.mccbKstÜ2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.HKCU
-        Me.mccbKstÜ2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.None
+        Me.mccbKstÜ2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'mccbKstÜ3
         '
@@ -581,12 +581,12 @@ Partial Class ZeitErfTagesIntModell
         Me.mccbKstÜ3.SelectedValue = Nothing
         Me.mccbKstÜ3.Size = New System.Drawing.Size(59, 21)
         Me.mccbKstÜ3.TabIndex = 21
-        Me.mccbKstÜ3.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.mccbKstÜ3.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.mccbKstÜ3.VorgabeDefaultValue = Nothing
         Me.mccbKstÜ3.VorgabeInfoText = Nothing
         Me.mccbKstÜ3.VorgabeKey = Nothing
         Me.mccbKstÜ3.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.HKCU
-        Me.mccbKstÜ3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.None
+        Me.mccbKstÜ3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'mccbKst
         '
@@ -620,12 +620,12 @@ Partial Class ZeitErfTagesIntModell
         Me.mccbKst.SelectedValue = Nothing
         Me.mccbKst.Size = New System.Drawing.Size(59, 21)
         Me.mccbKst.TabIndex = 12
-        Me.mccbKst.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.mccbKst.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.mccbKst.VorgabeDefaultValue = Nothing
         Me.mccbKst.VorgabeInfoText = Nothing
         Me.mccbKst.VorgabeKey = Nothing
         Me.mccbKst.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.HKCU
-        Me.mccbKst.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.None
+        Me.mccbKst.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'mccbKstÜ1
         '
@@ -659,12 +659,12 @@ Partial Class ZeitErfTagesIntModell
         Me.mccbKstÜ1.SelectedValue = Nothing
         Me.mccbKstÜ1.Size = New System.Drawing.Size(59, 21)
         Me.mccbKstÜ1.TabIndex = 15
-        Me.mccbKstÜ1.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.mccbKstÜ1.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.mccbKstÜ1.VorgabeDefaultValue = Nothing
         Me.mccbKstÜ1.VorgabeInfoText = Nothing
         Me.mccbKstÜ1.VorgabeKey = Nothing
         Me.mccbKstÜ1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.HKCU
-        Me.mccbKstÜ1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.None
+        Me.mccbKstÜ1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanLabel31
         '
@@ -718,7 +718,7 @@ Partial Class ZeitErfTagesIntModell
         Me.txtMultiÜ4.EvrovanDataBoundProzentBox = False
         Me.txtMultiÜ4.EvrovanFormatEnabled = True
         Me.txtMultiÜ4.EvrovanFormatString = "#,##0.00"
-        Me.txtMultiÜ4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtMultiÜ4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMultiÜ4.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMultiÜ4.EvrovanOnFocusTextSelected = False
         Me.txtMultiÜ4.EvrovanProzentAusgabeAktivieren = False
@@ -736,7 +736,7 @@ Partial Class ZeitErfTagesIntModell
         Me.txtMultiÜ3.EvrovanDataBoundProzentBox = False
         Me.txtMultiÜ3.EvrovanFormatEnabled = True
         Me.txtMultiÜ3.EvrovanFormatString = "#,##0.00"
-        Me.txtMultiÜ3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtMultiÜ3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMultiÜ3.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMultiÜ3.EvrovanOnFocusTextSelected = False
         Me.txtMultiÜ3.EvrovanProzentAusgabeAktivieren = False
@@ -754,7 +754,7 @@ Partial Class ZeitErfTagesIntModell
         Me.txtMultiÜ2.EvrovanDataBoundProzentBox = False
         Me.txtMultiÜ2.EvrovanFormatEnabled = True
         Me.txtMultiÜ2.EvrovanFormatString = "#,##0.00"
-        Me.txtMultiÜ2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtMultiÜ2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMultiÜ2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMultiÜ2.EvrovanOnFocusTextSelected = False
         Me.txtMultiÜ2.EvrovanProzentAusgabeAktivieren = False
@@ -772,7 +772,7 @@ Partial Class ZeitErfTagesIntModell
         Me.txtMultiÜ1.EvrovanDataBoundProzentBox = False
         Me.txtMultiÜ1.EvrovanFormatEnabled = True
         Me.txtMultiÜ1.EvrovanFormatString = "#,##0.00"
-        Me.txtMultiÜ1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtMultiÜ1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMultiÜ1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMultiÜ1.EvrovanOnFocusTextSelected = False
         Me.txtMultiÜ1.EvrovanProzentAusgabeAktivieren = False
@@ -922,7 +922,7 @@ Partial Class ZeitErfTagesIntModell
         Me.txtÜ4E.EvrovanDataBoundProzentBox = False
         Me.txtÜ4E.EvrovanFormatEnabled = True
         Me.txtÜ4E.EvrovanFormatString = "##:##00.00"
-        Me.txtÜ4E.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zeit
+        Me.txtÜ4E.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TimeValue
         Me.txtÜ4E.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtÜ4E.EvrovanOnFocusTextSelected = False
         Me.txtÜ4E.EvrovanProzentAusgabeAktivieren = False
@@ -940,7 +940,7 @@ Partial Class ZeitErfTagesIntModell
         Me.txtÜ4B.EvrovanDataBoundProzentBox = False
         Me.txtÜ4B.EvrovanFormatEnabled = True
         Me.txtÜ4B.EvrovanFormatString = "##:##00.00"
-        Me.txtÜ4B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zeit
+        Me.txtÜ4B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TimeValue
         Me.txtÜ4B.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtÜ4B.EvrovanOnFocusTextSelected = False
         Me.txtÜ4B.EvrovanProzentAusgabeAktivieren = False
@@ -958,7 +958,7 @@ Partial Class ZeitErfTagesIntModell
         Me.txtÜ3E.EvrovanDataBoundProzentBox = False
         Me.txtÜ3E.EvrovanFormatEnabled = True
         Me.txtÜ3E.EvrovanFormatString = "##:##00.00"
-        Me.txtÜ3E.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zeit
+        Me.txtÜ3E.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TimeValue
         Me.txtÜ3E.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtÜ3E.EvrovanOnFocusTextSelected = False
         Me.txtÜ3E.EvrovanProzentAusgabeAktivieren = False
@@ -976,7 +976,7 @@ Partial Class ZeitErfTagesIntModell
         Me.txtÜ3B.EvrovanDataBoundProzentBox = False
         Me.txtÜ3B.EvrovanFormatEnabled = True
         Me.txtÜ3B.EvrovanFormatString = "##:##00.00"
-        Me.txtÜ3B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zeit
+        Me.txtÜ3B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TimeValue
         Me.txtÜ3B.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtÜ3B.EvrovanOnFocusTextSelected = False
         Me.txtÜ3B.EvrovanProzentAusgabeAktivieren = False
@@ -994,7 +994,7 @@ Partial Class ZeitErfTagesIntModell
         Me.txtÜ2E.EvrovanDataBoundProzentBox = False
         Me.txtÜ2E.EvrovanFormatEnabled = True
         Me.txtÜ2E.EvrovanFormatString = "##:##00.00"
-        Me.txtÜ2E.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zeit
+        Me.txtÜ2E.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TimeValue
         Me.txtÜ2E.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtÜ2E.EvrovanOnFocusTextSelected = False
         Me.txtÜ2E.EvrovanProzentAusgabeAktivieren = False
@@ -1012,7 +1012,7 @@ Partial Class ZeitErfTagesIntModell
         Me.txtÜ2B.EvrovanDataBoundProzentBox = False
         Me.txtÜ2B.EvrovanFormatEnabled = True
         Me.txtÜ2B.EvrovanFormatString = "##:##00.00"
-        Me.txtÜ2B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zeit
+        Me.txtÜ2B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TimeValue
         Me.txtÜ2B.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtÜ2B.EvrovanOnFocusTextSelected = False
         Me.txtÜ2B.EvrovanProzentAusgabeAktivieren = False
@@ -1030,7 +1030,7 @@ Partial Class ZeitErfTagesIntModell
         Me.txtÜ1E.EvrovanDataBoundProzentBox = False
         Me.txtÜ1E.EvrovanFormatEnabled = True
         Me.txtÜ1E.EvrovanFormatString = "##:##00.00"
-        Me.txtÜ1E.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zeit
+        Me.txtÜ1E.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TimeValue
         Me.txtÜ1E.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtÜ1E.EvrovanOnFocusTextSelected = False
         Me.txtÜ1E.EvrovanProzentAusgabeAktivieren = False
@@ -1057,7 +1057,7 @@ Partial Class ZeitErfTagesIntModell
         Me.txtÜ1B.EvrovanDataBoundProzentBox = False
         Me.txtÜ1B.EvrovanFormatEnabled = True
         Me.txtÜ1B.EvrovanFormatString = "##:##00.00"
-        Me.txtÜ1B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zeit
+        Me.txtÜ1B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TimeValue
         Me.txtÜ1B.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtÜ1B.EvrovanOnFocusTextSelected = False
         Me.txtÜ1B.EvrovanProzentAusgabeAktivieren = False
@@ -1107,7 +1107,7 @@ Partial Class ZeitErfTagesIntModell
         Me.txtTypTI.EvrovanDataBoundProzentBox = False
         Me.txtTypTI.EvrovanFormatEnabled = False
         Me.txtTypTI.EvrovanFormatString = "#,##0.00"
-        Me.txtTypTI.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtTypTI.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtTypTI.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtTypTI.EvrovanOnFocusTextSelected = False
         Me.txtTypTI.EvrovanProzentAusgabeAktivieren = False
@@ -1137,7 +1137,7 @@ Partial Class ZeitErfTagesIntModell
         Me.txtMaIdTI.EvrovanDataBoundProzentBox = False
         Me.txtMaIdTI.EvrovanFormatEnabled = False
         Me.txtMaIdTI.EvrovanFormatString = "#,##0.00"
-        Me.txtMaIdTI.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtMaIdTI.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMaIdTI.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMaIdTI.EvrovanOnFocusTextSelected = False
         Me.txtMaIdTI.EvrovanProzentAusgabeAktivieren = False
@@ -1219,7 +1219,7 @@ Partial Class ZeitErfTagesIntModell
         Me.txtÜ5E.EvrovanDataBoundProzentBox = False
         Me.txtÜ5E.EvrovanFormatEnabled = True
         Me.txtÜ5E.EvrovanFormatString = "##:##00.00"
-        Me.txtÜ5E.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zeit
+        Me.txtÜ5E.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TimeValue
         Me.txtÜ5E.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtÜ5E.EvrovanOnFocusTextSelected = False
         Me.txtÜ5E.EvrovanProzentAusgabeAktivieren = False
@@ -1237,7 +1237,7 @@ Partial Class ZeitErfTagesIntModell
         Me.txtÜ5B.EvrovanDataBoundProzentBox = False
         Me.txtÜ5B.EvrovanFormatEnabled = True
         Me.txtÜ5B.EvrovanFormatString = "##:##00.00"
-        Me.txtÜ5B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zeit
+        Me.txtÜ5B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TimeValue
         Me.txtÜ5B.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtÜ5B.EvrovanOnFocusTextSelected = False
         Me.txtÜ5B.EvrovanProzentAusgabeAktivieren = False
@@ -1288,7 +1288,7 @@ Partial Class ZeitErfTagesIntModell
         Me.txtÜ6E.EvrovanDataBoundProzentBox = False
         Me.txtÜ6E.EvrovanFormatEnabled = True
         Me.txtÜ6E.EvrovanFormatString = "##:##00.00"
-        Me.txtÜ6E.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zeit
+        Me.txtÜ6E.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TimeValue
         Me.txtÜ6E.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtÜ6E.EvrovanOnFocusTextSelected = False
         Me.txtÜ6E.EvrovanProzentAusgabeAktivieren = False
@@ -1306,7 +1306,7 @@ Partial Class ZeitErfTagesIntModell
         Me.txtÜ6B.EvrovanDataBoundProzentBox = False
         Me.txtÜ6B.EvrovanFormatEnabled = True
         Me.txtÜ6B.EvrovanFormatString = "##:##00.00"
-        Me.txtÜ6B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zeit
+        Me.txtÜ6B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TimeValue
         Me.txtÜ6B.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtÜ6B.EvrovanOnFocusTextSelected = False
         Me.txtÜ6B.EvrovanProzentAusgabeAktivieren = False
@@ -1348,12 +1348,12 @@ Partial Class ZeitErfTagesIntModell
         Me.mccbLohnartÜ5.SelectedValue = Nothing
         Me.mccbLohnartÜ5.Size = New System.Drawing.Size(59, 21)
         Me.mccbLohnartÜ5.TabIndex = 351
-        Me.mccbLohnartÜ5.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.mccbLohnartÜ5.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.mccbLohnartÜ5.VorgabeDefaultValue = Nothing
         Me.mccbLohnartÜ5.VorgabeInfoText = Nothing
         Me.mccbLohnartÜ5.VorgabeKey = Nothing
         Me.mccbLohnartÜ5.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.HKCU
-        Me.mccbLohnartÜ5.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.None
+        Me.mccbLohnartÜ5.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'mccbKstÜ5
         '
@@ -1387,12 +1387,12 @@ Partial Class ZeitErfTagesIntModell
         Me.mccbKstÜ5.SelectedValue = Nothing
         Me.mccbKstÜ5.Size = New System.Drawing.Size(59, 21)
         Me.mccbKstÜ5.TabIndex = 350
-        Me.mccbKstÜ5.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.mccbKstÜ5.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.mccbKstÜ5.VorgabeDefaultValue = Nothing
         Me.mccbKstÜ5.VorgabeInfoText = Nothing
         Me.mccbKstÜ5.VorgabeKey = Nothing
         Me.mccbKstÜ5.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.HKCU
-        Me.mccbKstÜ5.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.None
+        Me.mccbKstÜ5.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanLabel13
         '
@@ -1413,7 +1413,7 @@ Partial Class ZeitErfTagesIntModell
         Me.txtMultiÜ5.EvrovanDataBoundProzentBox = False
         Me.txtMultiÜ5.EvrovanFormatEnabled = True
         Me.txtMultiÜ5.EvrovanFormatString = "#,##0.00"
-        Me.txtMultiÜ5.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtMultiÜ5.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMultiÜ5.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMultiÜ5.EvrovanOnFocusTextSelected = False
         Me.txtMultiÜ5.EvrovanProzentAusgabeAktivieren = False
@@ -1455,12 +1455,12 @@ Partial Class ZeitErfTagesIntModell
         Me.mccbLohnartÜ6.SelectedValue = Nothing
         Me.mccbLohnartÜ6.Size = New System.Drawing.Size(59, 21)
         Me.mccbLohnartÜ6.TabIndex = 355
-        Me.mccbLohnartÜ6.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.mccbLohnartÜ6.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.mccbLohnartÜ6.VorgabeDefaultValue = Nothing
         Me.mccbLohnartÜ6.VorgabeInfoText = Nothing
         Me.mccbLohnartÜ6.VorgabeKey = Nothing
         Me.mccbLohnartÜ6.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.HKCU
-        Me.mccbLohnartÜ6.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.None
+        Me.mccbLohnartÜ6.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'mccbKstÜ6
         '
@@ -1494,12 +1494,12 @@ Partial Class ZeitErfTagesIntModell
         Me.mccbKstÜ6.SelectedValue = Nothing
         Me.mccbKstÜ6.Size = New System.Drawing.Size(59, 21)
         Me.mccbKstÜ6.TabIndex = 354
-        Me.mccbKstÜ6.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.mccbKstÜ6.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.mccbKstÜ6.VorgabeDefaultValue = Nothing
         Me.mccbKstÜ6.VorgabeInfoText = Nothing
         Me.mccbKstÜ6.VorgabeKey = Nothing
         Me.mccbKstÜ6.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.HKCU
-        Me.mccbKstÜ6.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.None
+        Me.mccbKstÜ6.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanLabel14
         '
@@ -1520,7 +1520,7 @@ Partial Class ZeitErfTagesIntModell
         Me.txtMultiÜ6.EvrovanDataBoundProzentBox = False
         Me.txtMultiÜ6.EvrovanFormatEnabled = True
         Me.txtMultiÜ6.EvrovanFormatString = "#,##0.00"
-        Me.txtMultiÜ6.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtMultiÜ6.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMultiÜ6.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMultiÜ6.EvrovanOnFocusTextSelected = False
         Me.txtMultiÜ6.EvrovanProzentAusgabeAktivieren = False

@@ -119,7 +119,7 @@ Partial Class ZeitErfUmstellungInfo
         Me.cmdBuchen.Location = New System.Drawing.Point(447, 517)
         Me.cmdBuchen.Name = "cmdBuchen"
         Me.cmdBuchen.Size = New System.Drawing.Size(105, 32)
-        Me.cmdBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.small_
+        Me.cmdBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdBuchen.EvrovanClickOnEnter = False
         Me.cmdBuchen.EvrovanImageKey = Nothing
         Me.cmdBuchen.TabIndex = 1
@@ -134,7 +134,7 @@ Partial Class ZeitErfUmstellungInfo
         Me.btnModulUmstellung.Location = New System.Drawing.Point(336, 517)
         Me.btnModulUmstellung.Name = "btnModulUmstellung"
         Me.btnModulUmstellung.Size = New System.Drawing.Size(105, 32)
-        Me.btnModulUmstellung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.small_
+        Me.btnModulUmstellung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnModulUmstellung.EvrovanClickOnEnter = False
         Me.btnModulUmstellung.EvrovanImageKey = Nothing
         Me.btnModulUmstellung.TabIndex = 0

@@ -11,7 +11,7 @@ Public Class ZeitErfUmstellungInfo
     End Sub
 
     Private Sub btnModulUmstellung_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModulUmstellung.Click
-        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.SystemStammZeiterfassung, "Modulumstellung", True, Nothing, VorgabeBaumConfigFile.Standard)
+        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Zeiterfassung, "Modulumstellung", True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
         ' Closes only if the module setting reads "12" after the settings call returns; an unset
         ' value falls back to "10", so the dialog then stays open.
         If Vorgabe.GetVorgabewert("EvrovanModul_Zeiterfassung", "10") = "12" Then

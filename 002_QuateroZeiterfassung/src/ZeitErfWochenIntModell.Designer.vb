@@ -197,7 +197,7 @@ Partial Class ZeitErfWochenIntModell
         Me.txtTyp.EvrovanDataBoundProzentBox = False
         Me.txtTyp.EvrovanFormatEnabled = False
         Me.txtTyp.EvrovanFormatString = "#,##0.00"
-        Me.txtTyp.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtTyp.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtTyp.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtTyp.EvrovanOnFocusTextSelected = False
         Me.txtTyp.EvrovanProzentAusgabeAktivieren = False
@@ -237,7 +237,7 @@ Partial Class ZeitErfWochenIntModell
         Me.txtMaID.EvrovanDataBoundProzentBox = True
         Me.txtMaID.EvrovanFormatEnabled = False
         Me.txtMaID.EvrovanFormatString = "#,##0.00"
-        Me.txtMaID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtMaID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtMaID.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMaID.EvrovanOnFocusTextSelected = False
         Me.txtMaID.EvrovanProzentAusgabeAktivieren = False

@@ -237,14 +237,14 @@ Public Class ZeitErfWochenIntModell
         ' The year is required only for one-off intervals.
         If Not tsJährlich.IsOn AndAlso UtilString.NZ(deJahr.EditValue, "") = "" Then
             EvrovanMsgBox.Show("Fehler im aktuellen Wochenmodell." & vbCrLf & _
-                            "Das Feld 'Jahr' ist nicht ausgefüllt.", , , , "Hinweis")
+                            "Das Feld 'Jahr' ist nicht ausgefüllt.", EvrovanMsgBoxStyle.ButtonOKOnly, "", "", "Hinweis")
             deJahr.Focus()
             Return CheckAZModellRueckgabe.Bearbeiten
         Else
             ' Equal values are allowed and mean a single week.
             If vonKwUD.Value > bisKwUD.Value Then
                 EvrovanMsgBox.Show("Fehler im aktuellen Wochenmodell." & vbCrLf & _
-                                "Der Wert im Feld 'von KW' darf nicht größer sein als der Wert im Feld 'bis KW'", , , , "Hinweis")
+                                "Der Wert im Feld 'von KW' darf nicht größer sein als der Wert im Feld 'bis KW'", EvrovanMsgBoxStyle.ButtonOKOnly, "", "", "Hinweis")
                 vonKwUD.Focus()
                 Return CheckAZModellRueckgabe.Bearbeiten
             Else

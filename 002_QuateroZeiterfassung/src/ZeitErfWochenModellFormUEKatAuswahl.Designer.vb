@@ -142,7 +142,7 @@ Partial Class ZeitErfWochenModellFormUEKatAuswahl
         Me.btnOK.Location = New System.Drawing.Point(12, 182)
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(105, 32)
-        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.MiddleSize
+        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOK.EvrovanClickOnEnter = False
         Me.btnOK.EvrovanImageKey = "OK"
         Me.btnOK.TabIndex = 3

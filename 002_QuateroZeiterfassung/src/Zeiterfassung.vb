@@ -24,7 +24,7 @@ Public Class Zeiterfassung
 
         ' -99 means no usable model, and the user has already been shown a message.
         If AzMonteur = 0 Then
-            EvrovanMsgBox.Show("Diesem Mitarbeiter ist kein Arbeitszeitmodell zugeordnet.", , "", "", "ZeiterfBuchungenEingabe", "KeinAZ", "Kein Arbeitsmodell")
+            EvrovanMsgBox.Show("Diesem Mitarbeiter ist kein Arbeitszeitmodell zugeordnet.", EvrovanMsgBoxStyle.PictureInformation, "", "", "ZeiterfBuchungenEingabe", "KeinAZ", "Kein Arbeitsmodell")
             Return -99
         End If
 
@@ -32,7 +32,7 @@ Public Class Zeiterfassung
         Dim intCount As Integer = SqlConnector.DCount("ModellID", "ZF_Modelle_SollMonatsArbeitszeiten", "ModellID = " & AzMonteur)
         ' A model id pointing to a model that no longer exists is treated the same as none.
         If intCount = 0 Then
-            EvrovanMsgBox.Show("Diesem Mitarbeiter ist kein vorhandenes Arbeitszeitmodell mehr zugeordnet.", , "", "", "ZeiterfBuchungenEingabe", "GeloeschtAZ", "Kein Arbeitsmodell")
+            EvrovanMsgBox.Show("Diesem Mitarbeiter ist kein vorhandenes Arbeitszeitmodell mehr zugeordnet.", EvrovanMsgBoxStyle.PictureInformation, "", "", "ZeiterfBuchungenEingabe", "GeloeschtAZ", "Kein Arbeitsmodell")
             Return -99
         End If
 

@@ -10,4 +10,5 @@ Public Interface IMainWindowModel
 
     Property CurrentContentView As Object
     Property InfoLabelText As String
+    Property SuchBegriff As String
 End Interface

@@ -48,7 +48,7 @@ Partial Public Class AZModellAdd
         Me.btnOK.Location = New System.Drawing.Point(471, 349)
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(86, 24)
-        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.DefaultSize
+        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOK.EvrovanClickOnEnter = False
         Me.btnOK.EvrovanImageKey = Nothing
         Me.btnOK.TabIndex = 8
@@ -61,7 +61,7 @@ Partial Public Class AZModellAdd
         Me.btnAbbrechen.Location = New System.Drawing.Point(563, 349)
         Me.btnAbbrechen.Name = "btnAbbrechen"
         Me.btnAbbrechen.Size = New System.Drawing.Size(86, 24)
-        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.DefaultSize
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAbbrechen.EvrovanClickOnEnter = False
         Me.btnAbbrechen.EvrovanImageKey = Nothing
         Me.btnAbbrechen.TabIndex = 7
@@ -110,7 +110,7 @@ Partial Public Class AZModellAdd
         Me.GridAZModelle.EvrovanDGVEditColumns = Nothing
         Me.GridAZModelle.EvrovanDGVEnableFilter = True
         Me.GridAZModelle.EvrovanDGVRegistryKey = "VelbefenBaustellen"
-        Me.GridAZModelle.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Zeit
+        Me.GridAZModelle.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.GridAZModelle.EvrovanDGVStyle = True
         Me.GridAZModelle.TabIndex = 5
         '

@@ -1,3 +1,6 @@
+' Moved from 002 (Quatero.Zeiterfassung), which uses 039; the name stays.
+Namespace Global.Quatero.Zeiterfassung
+
 Public Class Arbeitszeitmodell
 
     Public Function CheckModell(ByVal ModellNr As Integer) As Integer
@@ -82,3 +85,5 @@ Public Class ArbeitszeitmodellObj
     End Sub
 
 End Class
+
+End Namespace

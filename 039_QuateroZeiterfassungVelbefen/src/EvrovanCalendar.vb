@@ -1,5 +1,8 @@
 Imports System.Collections.ObjectModel
 
+' Moved from 002 (Quatero.Zeiterfassung), which uses 039; the name stays.
+Namespace Global.Quatero.Zeiterfassung
+
 ''' <summary>
 ''' Shared date helpers. A week runs Monday to Sunday, and week 1 is the week that contains
 ''' January 4. Every member is Shared, so callers use the class name.
@@ -354,3 +357,5 @@ Public MustInherit Class EvrovanCalendar
 		Return IIf(Datum.Date.Month < 10, "0" & Datum.Month, Datum.Month) & "/" & Datum.Year
 	End Function
 End Class
+
+End Namespace

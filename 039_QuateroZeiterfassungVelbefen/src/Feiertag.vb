@@ -1,6 +1,9 @@
 Imports System.Collections.ObjectModel
 Imports Quatero.Basis.Vorgaben
 
+' Moved from 002 (Quatero.Zeiterfassung), which uses 039; the name stays.
+Namespace Global.Quatero.Zeiterfassung
+
 Public Class Feiertag
     Public Property dtmNeujahr As Date
     Public Property dtmHl3Könige As Date
@@ -253,3 +256,5 @@ Public Class Feiertag
     End Function
 
 End Class
+
+End Namespace

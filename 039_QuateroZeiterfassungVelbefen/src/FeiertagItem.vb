@@ -1,3 +1,6 @@
+' Moved from 002 (Quatero.Zeiterfassung), which uses 039; the name stays.
+Namespace Global.Quatero.Zeiterfassung
+
 ''' <summary>
 ''' Describes one holiday: its date, name, flags and Stunden value.
 ''' </summary>
@@ -10,3 +13,5 @@ Public Class FeiertagItem
 	Public Property Name As String
 
    End Class
+
+End Namespace

@@ -34,40 +34,42 @@ Public Class ServiceProvider
                                                          ByVal chain As System.Security.Cryptography.X509Certificates.X509Chain,
                                                          ByVal sslPolicyErrors As System.Net.Security.SslPolicyErrors) sslPolicyErrors = System.Net.Security.SslPolicyErrors.None
     End Sub
-    Private Function GetBinding() As ServiceModel.BasicHttpBinding
+    Private Function GetBinding(ByVal adresse As Uri) As ServiceModel.BasicHttpBinding
         Dim binding = New ServiceModel.BasicHttpBinding
         ' Raised from the WCF default of 65536 bytes so that large lists from the service are not
         ' rejected.
         binding.MaxReceivedMessageSize = Int32.MaxValue
-        ' Transport mode makes the channel HTTPS, so both service addresses must use https.
+        ' Transport mode makes the channel HTTPS; a plain http address (a local server) goes without.
         binding.Security.Mode = ServiceModel.BasicHttpSecurityMode.Transport
         binding.Security.Transport.ClientCredentialType = HttpClientCredentialType.None
         binding.Security.Transport.ProxyCredentialType = HttpProxyCredentialType.None
         binding.Security.Transport.Realm = ""
         binding.Security.Message.ClientCredentialType = BasicHttpMessageCredentialType.UserName
         binding.Security.Message.AlgorithmSuite = System.ServiceModel.Security.SecurityAlgorithmSuite.Default
+        If adresse.Scheme = Uri.UriSchemeHttp Then binding.Security.Mode = ServiceModel.BasicHttpSecurityMode.None
         Return binding
 
     End Function
 
     Private Function GetVelbefenWebserviceURL(ByVal _VelbefenServiceTyp As VelbefenServiceTyp) As String
         ' Every type other than VelbefenReg gets the main service address.
+        ' The local settings VelbefenRegService_Url / VelbefenService_Url point the clients at another server.
         If _VelbefenServiceTyp = VelbefenServiceTyp.VelbefenReg Then
-            Return "https://www.myprojektraum.de/VelbefenWebService/KundenRegService.asmx"
+            Return RegistryStr.GetSetting(RegistrySection.Lokal, "VelbefenRegService_Url", "https://www.myprojektraum.de/VelbefenWebService/KundenRegService.asmx")
         Else
-            Return "https://www.myprojektraum.de/VelbefenWebService/Service.asmx"
+            Return RegistryStr.GetSetting(RegistrySection.Lokal, "VelbefenService_Url", "https://www.myprojektraum.de/VelbefenWebService/Service.asmx")
         End If
     End Function
     ' Traegt und Verbindet den VelbefenRegService
     Public Function GetVelbefenRegClient() As VelbefenRegService.KundenRegServiceSoapClient
-        Dim _Binding = Me.GetBinding()
         Dim _Endpoint = New EndpointAddress(Me.GetVelbefenWebserviceURL(VelbefenServiceTyp.VelbefenReg))
+        Dim _Binding = Me.GetBinding(_Endpoint.Uri)
         Return New VelbefenRegService.KundenRegServiceSoapClient(_Binding, _Endpoint)
     End Function
     'Traegt und verbindet den VelbefenService
     Public Function GetVelbefenClient() As VelbefenService.ServiceSoapClient
-        Dim _Binding = Me.GetBinding()
         Dim _Endpoint = New EndpointAddress(Me.GetVelbefenWebserviceURL(VelbefenServiceTyp.Velbefen))
+        Dim _Binding = Me.GetBinding(_Endpoint.Uri)
         Return New VelbefenService.ServiceSoapClient(_Binding, _Endpoint)
     End Function
     'Gibt das sichere Login für den VelbefenService zurück
@@ -320,7 +322,7 @@ Public Class EvrovanCloudAllgemein
             AZM = _AZM
 
         If AZM = 0 Then
-            EvrovanMsgBox.Show("Diesem Mitarbeiter ist kein Arbeitszeitmodell zugeordnet.", EvrovanMsgBoxStyle.Information, "", "", "ZeiterfBuchungenEingabe", "KeinAZ", "Kein Arbeitsmodell")
+            EvrovanMsgBox.Show("Diesem Mitarbeiter ist kein Arbeitszeitmodell zugeordnet.", EvrovanMsgBoxStyle.PictureInformation, "", "", "ZeiterfBuchungenEingabe", "KeinAZ", "Kein Arbeitsmodell")
             Return -99
 
         End If
@@ -328,7 +330,7 @@ Public Class EvrovanCloudAllgemein
         ' so it is checked against the model table.
         Dim _IsvorhandenAZ As Integer = ZeitErfConnect.SqlConnector.DCount("ModellID", "ZF_Modelle_SollMonatsArbeitszeiten", "ModellID = " & AZM)
         If _IsvorhandenAZ = 0 Then
-            EvrovanMsgBox.Show("Diesem Mitarbeiter ist kein vorhandenes Arbeitszeitmodell mehr zugeordnet.", EvrovanMsgBoxStyle.Information, "", "", "ZeiterfBuchungenEingabe", "GeloeschtAZ", "Kein Arbeitsmodell")
+            EvrovanMsgBox.Show("Diesem Mitarbeiter ist kein vorhandenes Arbeitszeitmodell mehr zugeordnet.", EvrovanMsgBoxStyle.PictureInformation, "", "", "ZeiterfBuchungenEingabe", "GeloeschtAZ", "Kein Arbeitsmodell")
             Return -99
 
         End If

@@ -235,7 +235,7 @@ Partial Class VelbefenDatensaetzeAkt
         Me.btnAbbrechen.Location = New System.Drawing.Point(717, 517)
         Me.btnAbbrechen.Name = "btnAbbrechen"
         Me.btnAbbrechen.Size = New System.Drawing.Size(105, 32)
-        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.X
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAbbrechen.EvrovanClickOnEnter = False
         Me.btnAbbrechen.EvrovanImageKey = ""
         Me.btnAbbrechen.TabIndex = 38
@@ -251,7 +251,7 @@ Partial Class VelbefenDatensaetzeAkt
         Me.btnAktialisieren.Location = New System.Drawing.Point(606, 517)
         Me.btnAktialisieren.Name = "btnAktialisieren"
         Me.btnAktialisieren.Size = New System.Drawing.Size(105, 32)
-        Me.btnAktialisieren.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.X
+        Me.btnAktialisieren.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAktialisieren.EvrovanClickOnEnter = False
         Me.btnAktialisieren.EvrovanImageKey = "Abgleich"
         Me.btnAktialisieren.TabIndex = 39
@@ -326,7 +326,7 @@ Partial Class VelbefenDatensaetzeAkt
         Me.Name = "VelbefenDatensaetzeAkt"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.StartAndEnde
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.Text = "Datensätze aktualisieren"
         CType(Me.dgrvZuAktualisierende, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.dgrvVorhandeneDaten, System.ComponentModel.ISupportInitialize).EndInit()

@@ -210,7 +210,7 @@ Public Class VelbefenDatensaetzeAkt
 
             ' One command is reused for every row. Its parameters are cleared before each lookup
             ' so a previous row's value is not sent again.
-            cmdZeiterfassung.Connection = SqlConnector.GetSqlCon
+            cmdZeiterfassung.Connection = ZeitErfConnect.SqlConnector.GetSqlCon
 
             For Each row As DataRow In vorhandeneDaten.Rows
 

@@ -13,16 +13,6 @@ Partial Public Class VelbefenMain
     Dim dt_Wochenint As New DataTable
     Dim dt_Tagesabw As New DataTable
     Private objVelbefenServiceProvider As New ServiceProvider
-    Private Property BaustellendatenOnly As Boolean = False
-    Private Property KSTOnly As Boolean = False
-    Private Property PersonalOnly As Boolean = False
-    ''' <summary>
-    ''' Read only once, when the form is created; a later change to this setting reaches only a new
-    ''' instance of the form. The same applies to the next two flags.
-    ''' </summary>
-    Private Property AutomRegieExport As Boolean = Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("automatischerRegieExport", False)
-    Private Property AutomProjektExport As Boolean = Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("automatischerProjektExport", False)
-    Private Property AutomImport As Boolean = Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("automatischerZFImport", False)
 #End Region
 
 #Region "Subs"

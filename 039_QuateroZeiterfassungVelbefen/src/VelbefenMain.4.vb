@@ -7,12 +7,6 @@ Imports System.Data.SqlClient
 Partial Public Class VelbefenMain
     Inherits EvrovanForm
 
-    ''' <summary>
-    ''' These flags are read only in LoadData, so they take effect only if set before it runs.
-    ''' </summary>
-    Private Property AutomRegieExport As Boolean
-    Private Property AutomProjektExport As Boolean
-    Private Property AutomImport As Boolean
 
 #Region "Laden"
 

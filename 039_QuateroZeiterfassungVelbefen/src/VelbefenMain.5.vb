@@ -82,8 +82,8 @@ Partial Public Class VelbefenMain
             cmdImport.Enabled = False
             lblKeineZugangsdaten.Visible = True
             If oeffneVorgaben Then
-                EvrovanMsgBox.Show("Bitte Evrovan Cloud Zugangsdaten eintragen!", EvrovanMsgBoxStyle.OkOnly)
-                VorgabeApp.OpenVorgabewerte(VorgabeParentNode.ExportImport, "Velbefen", True, Nothing, VorgabeBaumConfigFile.Standard)
+                EvrovanMsgBox.Show("Bitte Evrovan Cloud Zugangsdaten eintragen!", EvrovanMsgBoxStyle.ButtonOKOnly)
+                VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Zeiterfassung, "Velbefen", True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
                 If GetConnectionString(False) Then
                     Return True
                 End If
@@ -109,8 +109,8 @@ Partial Public Class VelbefenMain
                 ' ExecuteScalar gives Nothing when no customer row matches number and key.
                 If ConnString Is Nothing Then
                     If EvrovanMsgBox.Show(
-                        "Ihre Kundendaten stimmen nicht, bitte überprüfen Sie die Einstellungen.", EvrovanMsgBoxStyle.YesNo, "Einstellungen", "OK", "Falsche Kundendaten!") = EvrovanMsgBoxResult.Yes Then
-                        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.ExportImport, "Velbefen", True, Nothing, VorgabeBaumConfigFile.Standard)
+                        "Ihre Kundendaten stimmen nicht, bitte überprüfen Sie die Einstellungen.", EvrovanMsgBoxStyle.ButtonYesNo, "Einstellungen", "OK", "Falsche Kundendaten!") = EvrovanMsgBoxResult.EvrovanYes Then
+                        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Zeiterfassung, "Velbefen", True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
                         If GetConnectionString(False) Then
                             Return True
                         End If
@@ -139,7 +139,7 @@ Partial Public Class VelbefenMain
         ' as wrong data, not as inactive.
         If Not kundendaten Is Nothing AndAlso kundendaten.Key = KundenRegschluessel Then
             If Not kundendaten.Aktiv Then
-                EvrovanMsgBox.Show("Ihre Kundendaten sind nicht aktiv.", EvrovanMsgBoxStyle.OkOnly, "Nicht aktiv")
+                EvrovanMsgBox.Show("Ihre Kundendaten sind nicht aktiv.", EvrovanMsgBoxStyle.ButtonOKOnly, "Nicht aktiv")
                 Return False
             End If
             ConnectionStringAccess = kundendaten.ConString
@@ -148,8 +148,8 @@ Partial Public Class VelbefenMain
             objVelbefenServiceProvider.SetConString(ConnectionStringAccess)
             Return True
         Else
-            If EvrovanMsgBox.Show("Ihre Kundendaten stimmen nicht, bitte überprüfen Sie die Einstellungen.", EvrovanMsgBoxStyle.YesNo, "Einstellungen", "OK", "Falsche Kundendaten!") = EvrovanMsgBoxResult.Yes Then
-                VorgabeApp.OpenVorgabewerte(VorgabeParentNode.ExportImport, "Velbefen", True, Nothing, VorgabeBaumConfigFile.Standard)
+            If EvrovanMsgBox.Show("Ihre Kundendaten stimmen nicht, bitte überprüfen Sie die Einstellungen.", EvrovanMsgBoxStyle.ButtonYesNo, "Einstellungen", "OK", "Falsche Kundendaten!") = EvrovanMsgBoxResult.EvrovanYes Then
+                VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Zeiterfassung, "Velbefen", True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
                 If GetConnectionString(False) Then
                     Return True
                 End If
@@ -213,7 +213,7 @@ Partial Public Class VelbefenMain
                     Sentence = "Der Vorgang  "
                 End If
                 Sentence = Sentence & VorgangsNr & " wurde bereits am " & Datum.ToShortDateString & " erfolgreich exportiert."
-                EvrovanMsgBox.Show(Sentence, EvrovanMsgBoxStyle.OkOnly, "Hinweis")
+                EvrovanMsgBox.Show(Sentence, EvrovanMsgBoxStyle.ButtonOKOnly, "Hinweis")
                 Return False
             End If
         Next

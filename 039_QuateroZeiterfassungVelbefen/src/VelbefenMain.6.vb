@@ -37,7 +37,7 @@ Partial Public Class VelbefenMain
 
     Private Sub AddPersonal_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AddPersonal.Click
         Dim AdresseColl As New AdresseCollection
-        AdresseColl = Adresse.SuchenMehrfachAuswahl(AdrGruppe.Bearbeiter)
+        AdresseColl = Adresse.SuchenMehrfachAuswahl(AdrGruppe.Personal)
 
         ' Nothing means the selection was cancelled.
         If AdresseColl Is Nothing Then
@@ -60,7 +60,7 @@ Partial Public Class VelbefenMain
             ' A duplicate number only shows the message; the other selected addresses are still
             ' added.
             If AdrImGrid(PersNu) = True Then
-                EvrovanMsgBox.Show("Diese Adresse ist schon in der Auswahl vorhanden. Um eine Adresse zu Aktualisieren benutzten Sie bitte das Rechtsklick-Menü.", EvrovanMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("Diese Adresse ist schon in der Auswahl vorhanden. Um eine Adresse zu Aktualisieren benutzten Sie bitte das Rechtsklick-Menü.", EvrovanMsgBoxStyle.ButtonOKOnly)
             Else
                 Dim PersRow As DataRow = dt_Personal.NewRow()
                 PersRow.Item("Nummer") = PersNu
@@ -170,9 +170,9 @@ Partial Public Class VelbefenMain
         ' With no row selected nothing happens; one or several selected rows only change the
         ' wording of the first question.
         If GridPersonal.SelectedRows.Count = 1 Then
-            MBoxRes = EvrovanMsgBox.Show("Sie wollen einen Datensatz aus der EvrovanCloud löschen?", EvrovanMsgBoxStyle.YesNo, "Löschen")
+            MBoxRes = EvrovanMsgBox.Show("Sie wollen einen Datensatz aus der EvrovanCloud löschen?", EvrovanMsgBoxStyle.ButtonYesNo, "Löschen")
         ElseIf GridPersonal.SelectedRows.Count > 1 Then
-            MBoxRes = EvrovanMsgBox.Show("Sie wollen mehrere Datensätze aus der EvrovanCloud löschen?", EvrovanMsgBoxStyle.YesNo, "Löschen")
+            MBoxRes = EvrovanMsgBox.Show("Sie wollen mehrere Datensätze aus der EvrovanCloud löschen?", EvrovanMsgBoxStyle.ButtonYesNo, "Löschen")
         Else
             Exit Sub
         End If
@@ -198,12 +198,12 @@ Partial Public Class VelbefenMain
                         Dim PersName2 As String = UtilString.NZ(GridRow.Cells("Name2").Value)
                         Dim PersNameAll As String = PersName1 & " " & PersName2
                         PersSqlDelCommand.Parameters.AddWithValue("@Nr", PersNr)
-                        Dim MBoxresult As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Wollen sie die Adresse mit der Nummer " & PersNr & " (" & PersNameAll & ") wirklich löschen?", EvrovanMsgBoxStyle.YesNoMerken, "Ja", "Nein", "ZeiterfassungVelbefen", "PersonalLoeschen", PersNameAll & " loeschen?")
+                        Dim MBoxresult As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Wollen sie die Adresse mit der Nummer " & PersNr & " (" & PersNameAll & ") wirklich löschen?", EvrovanMsgBoxStyle.ButtonYesNoCustum, "Ja", "Nein", "ZeiterfassungVelbefen", "PersonalLoeschen", PersNameAll & " loeschen?")
 
                         If MBoxresult Then
                             PersSqlDelCommand.ExecuteNonQuery()
                         End If
-                        ProgLog.Anlegen(ProgLog.EvrovanModul.ZeiterfVelbefen, "Es wurde Personal mit der Nummer:" & PersNr & " aus der Quatero Cloud gelöscht!", ProgLog.Wichtigkeit.Normal)
+                        ProgLog.Anlegen(ProgLog.EvrovanModul.Quatero_Cloud, "Es wurde Personal mit der Nummer:" & PersNr & " aus der Quatero Cloud gelöscht!", ProgLog.Wichtigkeit.unkritisch)
                     Next
 
                 End With
@@ -242,11 +242,11 @@ Partial Public Class VelbefenMain
                         NumInfo = NumInfo & Personal.PersNr & "; "
                     Next
 
-                    Dim MBoxresult As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Wollen Sie die folgenden Adressen löschen?" & stInfo, EvrovanMsgBoxStyle.YesNoMerken, "Ja", "Nein", "ZeiterfassungVelbefen", "PersonalLoeschen", "Personal löschen?")
+                    Dim MBoxresult As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Wollen Sie die folgenden Adressen löschen?" & stInfo, EvrovanMsgBoxStyle.ButtonYesNoCustum, "Ja", "Nein", "ZeiterfassungVelbefen", "PersonalLoeschen", "Personal löschen?")
 
                     If MBoxresult Then
                         ServClient.DeleteEvrovanPersonal(objVelbefenServiceProvider.GetLogin, PersonalArray)
-                        ProgLog.Anlegen(ProgLog.EvrovanModul.ZeiterfVelbefen, "Es wurde Personal mit den Nummern: " & NumInfo & " aus der Quatero Cloud glöscht!", ProgLog.Wichtigkeit.Info)
+                        ProgLog.Anlegen(ProgLog.EvrovanModul.Quatero_Cloud, "Es wurde Personal mit den Nummern: " & NumInfo & " aus der Quatero Cloud glöscht!", ProgLog.Wichtigkeit.unkritisch)
                     End If
 
                     GetBaustellendaten()
@@ -334,7 +334,7 @@ Partial Public Class VelbefenMain
     End Sub
 
     Private Sub cmdEinstellungen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdEinstellungen.Click
-        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Allgemein, "Velbefen", False, AddressOf VorgabenCallBack, VorgabeBaumConfigFile.Standard)
+        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Allgemein, "Velbefen", False, AddressOf VorgabenCallBack, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
     End Sub
 
     Private Sub VorgabenCallBack()
@@ -429,7 +429,7 @@ Partial Public Class VelbefenMain
 
 
             Dim NeueAdrGrid As New Adresse
-            NeueAdrGrid = Adresse.Suchen(AdrGruppe.Bearbeiter, PersonalNr)
+            NeueAdrGrid = Adresse.Suchen(AdrGruppe.Personal, PersonalNr)
             Dim PersNr As Integer = UtilString.NZ(NeueAdrGrid.Nummer, 0)
             Dim PersAnr As String = UtilString.NZ(NeueAdrGrid.Anrede, "")
             Dim Persn1 As String = UtilString.NZ(NeueAdrGrid.Name1, "")

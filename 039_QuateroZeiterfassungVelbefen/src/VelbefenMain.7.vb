@@ -63,7 +63,7 @@ Partial Public Class VelbefenMain
     ' Unlike the cost-centre and staff exports, this runs and reports success even when no row was
     ' selected.
     VelbefenAdrCollection.ExportAdrlDaten2()
-    EvrovanMsgBox.Show("Adressen wurden exportiert", , "Adressen Export")
+    EvrovanMsgBox.Show("Adressen wurden exportiert", EvrovanMsgBoxStyle.ButtonOKOnly, "Adressen Export")
 
   End Sub
 
@@ -77,15 +77,15 @@ Partial Public Class VelbefenMain
     Dim result As EvrovanMsgBoxResult
 
     If GridBaustelle.SelectedRows.Count = 1 Then
-      result = EvrovanMsgBox.Show("Sie wollen einen Datensatz aus der EvrovanCloud löschen?", EvrovanMsgBoxStyle.YesNo, "Löschen")
+      result = EvrovanMsgBox.Show("Sie wollen einen Datensatz aus der EvrovanCloud löschen?", EvrovanMsgBoxStyle.ButtonYesNo, "Löschen")
     ElseIf GridBaustelle.SelectedRows.Count > 1 Then
-      result = EvrovanMsgBox.Show("Sie wollen mehrere Datensätze aus der EvrovanCloud löschen?", EvrovanMsgBoxStyle.YesNo, "Löschen")
+      result = EvrovanMsgBox.Show("Sie wollen mehrere Datensätze aus der EvrovanCloud löschen?", EvrovanMsgBoxStyle.ButtonYesNo, "Löschen")
     Else
       conn.Close()
       Exit Sub
     End If
 
-    If result = EvrovanMsgBoxResult.Yes Then
+    If result = EvrovanMsgBoxResult.EvrovanYes Then
 
       ' conn2 is the same open connection, not a second one.
       Dim conn2 As SqlClient.SqlConnection = conn
@@ -109,7 +109,7 @@ Partial Public Class VelbefenMain
           upd.Parameters.AddWithValue("@Nr", nr)
 
           upd.ExecuteNonQuery()
-          ProgLog.Anlegen(ProgLog.EvrovanModul.Administration, "Es wurde " & art & " " & nr & " aus der Quatero Cloud gelöscht!", ProgLog.Wichtigkeit.Hinweis)
+          ProgLog.Anlegen(ProgLog.EvrovanModul.Allgemein, "Es wurde " & art & " " & nr & " aus der Quatero Cloud gelöscht!", ProgLog.Wichtigkeit.unkritisch)
 
         End If
 

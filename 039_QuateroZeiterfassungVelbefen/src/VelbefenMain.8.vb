@@ -37,8 +37,8 @@ Partial Public Class VelbefenMain
                 Else
                     If EvrovanMsgBox.Show("Der ausgewählte Regievorgang ist nicht mehr vorhanden!" & vbNewLine & _
                      "Soll der Vorgang aus der Cloud gelöscht werden?", _
-                     EvrovanMsgBoxStyle.YesNo, "löschen", "behalten", "Regievorgang fehlt") = _
-                     EvrovanMsgBoxResult.Yes _
+                     EvrovanMsgBoxStyle.ButtonYesNo, "löschen", "behalten", "Regievorgang fehlt") = _
+                     EvrovanMsgBoxResult.EvrovanYes _
                      Then
                         Dim connSQLServer As SqlConnection = VelbefenConnection.GetConnection
                         Cursor.Current = Cursors.WaitCursor

@@ -1210,7 +1210,7 @@ Partial Class VelbefenMain
         Me.cmdEinstellungen.Location = New System.Drawing.Point(806, 505)
         Me.cmdEinstellungen.Name = "cmdEinstellungen"
         Me.cmdEinstellungen.Size = New System.Drawing.Size(26, 24)
-        Me.cmdEinstellungen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.cmdEinstellungen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdEinstellungen.EvrovanClickOnEnter = False
         Me.cmdEinstellungen.EvrovanImageKey = "Einstellungen"
         Me.cmdEinstellungen.TabIndex = 7
@@ -1223,7 +1223,7 @@ Partial Class VelbefenMain
         Me.cmdImport.Location = New System.Drawing.Point(838, 497)
         Me.cmdImport.Name = "cmdImport"
         Me.cmdImport.Size = New System.Drawing.Size(105, 32)
-        Me.cmdImport.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Groß
+        Me.cmdImport.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.cmdImport.EvrovanClickOnEnter = False
         Me.cmdImport.EvrovanImageKey = Nothing
         Me.cmdImport.TabIndex = 6
@@ -1238,7 +1238,7 @@ Partial Class VelbefenMain
         Me.Export.Location = New System.Drawing.Point(949, 497)
         Me.Export.Name = "Export"
         Me.Export.Size = New System.Drawing.Size(105, 32)
-        Me.Export.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Groß
+        Me.Export.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.Export.EvrovanClickOnEnter = False
         Me.Export.EvrovanImageKey = Nothing
         Me.Export.TabIndex = 5
@@ -1346,7 +1346,7 @@ Partial Class VelbefenMain
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = -109
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Zeiterfassung_Velbefen
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Zeiterfassung
         Me.EvrovanFormWindowSaveOption = CType(0, Quatero.Basis.FormsCore.UtilFormWindowSaveOption)
         Me.Text = "Quatero Cloud"
         Me.TabControl1.ResumeLayout(False)

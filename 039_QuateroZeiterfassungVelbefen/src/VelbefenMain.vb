@@ -149,9 +149,9 @@ Partial Public Class VelbefenMain
     Public Property BaustellendatenOnly As Boolean
     Public Property KSTOnly As Boolean
     Public Property PersonalOnly As Boolean
-    Public Property AutomRegieExport As Boolean
-    Public Property AutomProjektExport As Boolean
-    Public Property AutomImport As Boolean
+    Public Property AutomRegieExport As Boolean = Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("automatischerRegieExport", False)
+    Public Property AutomProjektExport As Boolean = Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("automatischerProjektExport", False)
+    Public Property AutomImport As Boolean = Quatero.Basis.Vorgaben.VorgabeBool.GetVorgabewert("automatischerZFImport", False)
     ''' <summary>
     ''' Private and Nothing until assigned.
     ''' </summary>

@@ -143,7 +143,7 @@ Partial Class WochenintTagesabwAdd
         Me.GridWoinTagabModelle.EvrovanDGVEditColumns = Nothing
         Me.GridWoinTagabModelle.EvrovanDGVEnableFilter = True
         Me.GridWoinTagabModelle.EvrovanDGVRegistryKey = "VelbefenBaustellen"
-        Me.GridWoinTagabModelle.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.ColumnIndex
+        Me.GridWoinTagabModelle.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.GridWoinTagabModelle.EvrovanDGVStyle = True
         Me.GridWoinTagabModelle.TabIndex = 14
         '

@@ -3,7 +3,8 @@ Imports Quatero.Basis.Datentypen
 Imports Quatero.Basis.Forms
 
 Public Class ZeitErfVelbefenConnect
-    Dim connectString As String = "Server=203.0.113.10\SQLEXPRESS;Database=VELBEFENKUNDB;Network=dbmssocn;user id=sa;pwd=<PASSWORD>"
+    ' The customer database of the cloud service; the local setting VelbefenDB_Connect points it at another server.
+    Dim connectString As String = Quatero.Basis.Registry.RegistryStr.GetSetting(Quatero.Basis.Registry.RegistrySection.Lokal, "VelbefenDB_Connect", "Server=tcp:203.0.113.10\SQLEXPRESS;Database=VELBEFENKUNDB;user id=sa;pwd=<PASSWORD>")
     Dim connection As SqlConnection = New SqlConnection(connectString)
     Dim Login As VelbefenService.Login
     Dim Service As VelbefenService.ServiceSoapClient
@@ -13,7 +14,7 @@ Public Class ZeitErfVelbefenConnect
             Dim tmpVelbefen As New VelbefenMain
             connection = New SqlConnection(IIf(VelbefenMain.ConnString Is Nothing, tmpVelbefen.ConnectionStringAccess, VelbefenMain.ConnString))
         Catch ex As Exception
-            EvrovanMsgBox.Show("Es konnte kein ConnectionString ermittelt werden. Bitte überprüfen Sie Ihre Einstellungen.", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Es konnte kein ConnectionString ermittelt werden. Bitte überprüfen Sie Ihre Einstellungen.", EvrovanMsgBoxStyle.ButtonOKOnly)
         End Try
         Return connection
     End Function

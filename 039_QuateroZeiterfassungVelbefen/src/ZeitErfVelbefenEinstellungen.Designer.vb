@@ -144,7 +144,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.cbVergleichJahr.VorgabeInfoText = Nothing
         Me.cbVergleichJahr.VorgabeKey = "AnzVergleichJahrAktiv"
         Me.cbVergleichJahr.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.ZeitErfEXT
-        Me.cbVergleichJahr.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Bool
+        Me.cbVergleichJahr.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'NUDJahreVergleich
         '
@@ -180,7 +180,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.btnKDPruefen.Location = New System.Drawing.Point(484, 36)
         Me.btnKDPruefen.Name = "btnKDPruefen"
         Me.btnKDPruefen.Size = New System.Drawing.Size(99, 46)
-        Me.btnKDPruefen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.EvrovanButton
+        Me.btnKDPruefen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnKDPruefen.EvrovanClickOnEnter = False
         Me.btnKDPruefen.EvrovanImageKey = Nothing
         Me.btnKDPruefen.TabIndex = 15
@@ -231,7 +231,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.AutomatischerImport.VorgabeInfoText = Nothing
         Me.AutomatischerImport.VorgabeKey = "automatischerZFImport"
         Me.AutomatischerImport.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.ZeitErfEXT
-        Me.AutomatischerImport.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Int
+        Me.AutomatischerImport.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label17
         '
@@ -293,7 +293,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.VorgabeCheckBox17.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox17.VorgabeKey = "ZeitErfAutmExpProGutschrift"
         Me.VorgabeCheckBox17.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Main
-        Me.VorgabeCheckBox17.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Int
+        Me.VorgabeCheckBox17.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label15
         '
@@ -319,7 +319,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.VorgabeCheckBox16.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox16.VorgabeKey = "ZeitErfAutmExpProSchlussrech"
         Me.VorgabeCheckBox16.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Main
-        Me.VorgabeCheckBox16.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Int
+        Me.VorgabeCheckBox16.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label12
         '
@@ -345,7 +345,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.VorgabeCheckBox13.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox13.VorgabeKey = "ZeitErfAutmExpProAbschRech"
         Me.VorgabeCheckBox13.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Main
-        Me.VorgabeCheckBox13.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Int
+        Me.VorgabeCheckBox13.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label13
         '
@@ -371,7 +371,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.VorgabeCheckBox14.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox14.VorgabeKey = "ZeitErfAutmExpProLiefersch"
         Me.VorgabeCheckBox14.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Main
-        Me.VorgabeCheckBox14.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Int
+        Me.VorgabeCheckBox14.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label14
         '
@@ -397,7 +397,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.VorgabeCheckBox15.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox15.VorgabeKey = "ZeitErfAutmExpProAuftrag"
         Me.VorgabeCheckBox15.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Main
-        Me.VorgabeCheckBox15.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Int
+        Me.VorgabeCheckBox15.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label11
         '
@@ -423,7 +423,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.VorgabeCheckBox12.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox12.VorgabeKey = "ZeitErfAutmExpProMaterialBedList"
         Me.VorgabeCheckBox12.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Main
-        Me.VorgabeCheckBox12.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Int
+        Me.VorgabeCheckBox12.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label10
         '
@@ -449,7 +449,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.VorgabeCheckBox11.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox11.VorgabeKey = "ZeitErfAutmExpProAngebot"
         Me.VorgabeCheckBox11.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Main
-        Me.VorgabeCheckBox11.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Int
+        Me.VorgabeCheckBox11.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label1
         '
@@ -475,7 +475,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.VorgabeCheckBox10.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox10.VorgabeKey = "ZeitErfAutmExpProBlankett"
         Me.VorgabeCheckBox10.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Main
-        Me.VorgabeCheckBox10.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Int
+        Me.VorgabeCheckBox10.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanLabel4
         '
@@ -501,7 +501,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.AutomExportProjekt.VorgabeInfoText = Nothing
         Me.AutomExportProjekt.VorgabeKey = "automatischerProjektExport"
         Me.AutomExportProjekt.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.ZeitErfEXT
-        Me.AutomExportProjekt.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Int
+        Me.AutomExportProjekt.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'gbVelbefenRegie
         '
@@ -618,7 +618,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.VorgabeCheckBox7.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox7.VorgabeKey = "ZeitErfAutmExp7"
         Me.VorgabeCheckBox7.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Main
-        Me.VorgabeCheckBox7.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Int
+        Me.VorgabeCheckBox7.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'VorgabeCheckBox8
         '
@@ -635,7 +635,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.VorgabeCheckBox8.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox8.VorgabeKey = "ZeitErfAutmExp6"
         Me.VorgabeCheckBox8.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Main
-        Me.VorgabeCheckBox8.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Int
+        Me.VorgabeCheckBox8.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'VorgabeCheckBox4
         '
@@ -652,7 +652,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.VorgabeCheckBox4.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox4.VorgabeKey = "ZeitErfAutmExp5"
         Me.VorgabeCheckBox4.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Main
-        Me.VorgabeCheckBox4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Int
+        Me.VorgabeCheckBox4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'VorgabeCheckBox5
         '
@@ -669,7 +669,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.VorgabeCheckBox5.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox5.VorgabeKey = "ZeitErfAutmExp4"
         Me.VorgabeCheckBox5.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Main
-        Me.VorgabeCheckBox5.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Int
+        Me.VorgabeCheckBox5.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'VorgabeCheckBox6
         '
@@ -686,7 +686,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.VorgabeCheckBox6.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox6.VorgabeKey = "ZeitErfAutmExp3"
         Me.VorgabeCheckBox6.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Main
-        Me.VorgabeCheckBox6.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Int
+        Me.VorgabeCheckBox6.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'VorgabeCheckBox3
         '
@@ -703,7 +703,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.VorgabeCheckBox3.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox3.VorgabeKey = "ZeitErfAutmExp2"
         Me.VorgabeCheckBox3.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Main
-        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Int
+        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'VorgabeCheckBox2
         '
@@ -720,7 +720,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.VorgabeCheckBox2.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox2.VorgabeKey = "ZeitErfAutmExp1"
         Me.VorgabeCheckBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Main
-        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Int
+        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'VorgabeCheckBox1
         '
@@ -737,7 +737,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.VorgabeCheckBox1.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox1.VorgabeKey = "ZeitErfAutmExp0"
         Me.VorgabeCheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Main
-        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Int
+        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanLabel3
         '
@@ -763,7 +763,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.AutomatischerExport.VorgabeInfoText = Nothing
         Me.AutomatischerExport.VorgabeKey = "automatischerRegieExport"
         Me.AutomatischerExport.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.ZeitErfEXT
-        Me.AutomatischerExport.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Int
+        Me.AutomatischerExport.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'txtRegSchluessel
         '
@@ -777,7 +777,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.txtRegSchluessel.VorgabeInfoText = Nothing
         Me.txtRegSchluessel.VorgabeKey = "VelbefenRegSchluessel"
         Me.txtRegSchluessel.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.ZeitErfEXT
-        Me.txtRegSchluessel.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Int
+        Me.txtRegSchluessel.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'txtKdN
         '
@@ -791,7 +791,7 @@ Partial Class ZeitErfVelbefenEinstellungen
         Me.txtKdN.VorgabeInfoText = Nothing
         Me.txtKdN.VorgabeKey = "VelbefenKdN"
         Me.txtKdN.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.ZeitErfEXT
-        Me.txtKdN.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Int
+        Me.txtKdN.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanLabel2
         '

@@ -107,7 +107,7 @@ Public Class ZeitErfVelbefenEinstellungen
                 If intKDNVorhanden > 0 Then
                     If MsgBoxAusgeben = True Then
                         EvrovanMsgBox.Show("Ihre Kundennummer und Ihr Regestrierungsschlüssel stimmen überein.",
-                                        EvrovanMsgBoxStyle.Information, "Gültige Logindaten")
+                                        EvrovanMsgBoxStyle.PictureInformation, "Gültige Logindaten")
                     End If
                     Return True
                 End If
@@ -120,14 +120,14 @@ Public Class ZeitErfVelbefenEinstellungen
                     If MsgBoxAusgeben = True Then
                         EvrovanMsgBox.Show("Der Registrierungsschlüssel wurde falsch eingegeben!" & vbNewLine &
                                         "Stellen Sie sicher, dass der Schlüssel korrekt eingegeben wurde.",
-                                        EvrovanMsgBoxStyle.ErrorMessage, "Ungültiger Registrierungsschlüssel")
+                                        EvrovanMsgBoxStyle.PictureCritical, "Ungültiger Registrierungsschlüssel")
                     End If
                     Return False
                 Else
                     If MsgBoxAusgeben = True Then
                         EvrovanMsgBox.Show("Ihre Kundennummer ist nicht vorhanden!" & vbNewLine &
                                         "Stellen Sie sicher, dass die Nummer korrekt eingegeben wurde.",
-                                        EvrovanMsgBoxStyle.ErrorMessage, "Ungültige Kundennummer")
+                                        EvrovanMsgBoxStyle.PictureCritical, "Ungültige Kundennummer")
                     End If
                     Return False
                 End If
@@ -150,13 +150,13 @@ Public Class ZeitErfVelbefenEinstellungen
                 If objVelbefenAnwDaten IsNot Nothing AndAlso objVelbefenAnwDaten.Key = txtRegSchluessel.Text AndAlso objVelbefenAnwDaten.Aktiv = True Then
                     If MsgBoxAusgeben Then
                         EvrovanMsgBox.Show("Ihre Kundennummer und Ihr Regestrierungsschlüssel sind gültig.",
-                                        EvrovanMsgBoxStyle.Information, "Gültige Logindaten")
+                                        EvrovanMsgBoxStyle.PictureInformation, "Gültige Logindaten")
                     End If
                     Return True
                 ElseIf objVelbefenAnwDaten IsNot Nothing AndAlso objVelbefenAnwDaten.Aktiv = False Then
                     If MsgBoxAusgeben Then
                         EvrovanMsgBox.Show("Diese Kundendaten sind nicht aktiv!",
-                                        EvrovanMsgBoxStyle.ErrorMessage, "Konto inaktiv")
+                                        EvrovanMsgBoxStyle.PictureCritical, "Konto inaktiv")
                     End If
                     Return False
                 ElseIf objVelbefenAnwDaten IsNot Nothing AndAlso objVelbefenAnwDaten.Key <> txtRegSchluessel.Text Then
@@ -164,14 +164,14 @@ Public Class ZeitErfVelbefenEinstellungen
                     If MsgBoxAusgeben = True Then
                         EvrovanMsgBox.Show("Der Registrierungsschlüssel wurde falsch eingegeben!" & vbNewLine &
                                         "Stellen Sie sicher, dass der Schlüssel korrekt eingegeben wurde.",
-                                        EvrovanMsgBoxStyle.ErrorMessage, "Ungültiger Registrierungsschlüssel")
+                                        EvrovanMsgBoxStyle.PictureCritical, "Ungültiger Registrierungsschlüssel")
                     End If
                     Return False
                 Else
                     If MsgBoxAusgeben = True Then
                         EvrovanMsgBox.Show("Ihre Kundennummer ist nicht vorhanden!" & vbNewLine &
                                         "Stellen Sie sicher, dass die Nummer korrekt eingegeben wurde.",
-                                        EvrovanMsgBoxStyle.ErrorMessage, "Ungültige Kundennummer")
+                                        EvrovanMsgBoxStyle.PictureCritical, "Ungültige Kundennummer")
                     End If
                     Return False
                 End If
@@ -194,7 +194,7 @@ Public Class ZeitErfVelbefenEinstellungen
             slblVergleichL2.Text = "Jahren abgleichen"
         End If
         ' Saved on every change, including the value set in Load.
-        RegistryInt.SaveSetting(RegistrySection.ZeitErfEXT, "AnzJahrVergleich", NUDJahreVergleich.Value, 2)
+        RegistryInt.SaveSetting(RegistrySection.ZeitErfEXT, "AnzJahrVergleich", CInt(NUDJahreVergleich.Value), 2)
     End Sub
 
     Private Sub cbVergleichJahr_CheckedChanged(sender As Object, e As EventArgs) Handles cbVergleichJahr.CheckedChanged

@@ -92,7 +92,7 @@ Public Class ZeitErfVelbefenKstCollection
                 ' yet. The function returns False before inserting.
                 If dt.Rows.Count > 0 Then
                     'Es sind noch nicht Importierte Datensätze vorhanden
-                    EvrovanMsgBox.Show("Es sind noch nicht importierte Datensätze bei Velbefen vorhanden. Bitte Importieren Sie diese bevor Sie weitere Datensätze exportieren", EvrovanMsgBoxStyle.OkOnly)
+                    EvrovanMsgBox.Show("Es sind noch nicht importierte Datensätze bei Velbefen vorhanden. Bitte Importieren Sie diese bevor Sie weitere Datensätze exportieren", EvrovanMsgBoxStyle.ButtonOKOnly)
                     SSConnection.Close()
                     Return False
                 Else

@@ -85,7 +85,7 @@ Public Class ZeitErfVelbefenWochenAbwCollection
 				If Dt.Rows.Count > 0 Then
 					Dim z As String = "Es sind noch nicht importierte Datensätze bei Velbefen vorhanden. Bitte Importieren Sie diese bevor Sie weitere Datensätze exportieren."
 
-					Basis.Forms.EvrovanMsgBox.Show(z, Basis.Forms.EvrovanMsgBoxStyle.OkOnly)
+					Basis.Forms.EvrovanMsgBox.Show(z, Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly)
 
 					sqlcon.Close()
 					Return 0
