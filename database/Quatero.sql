@@ -5245,3 +5245,15 @@ CREATE TABLE [dbo].[KurzBriefSignaturen] (
     CONSTRAINT [PK_KurzBriefSignaturen] PRIMARY KEY ([ID])
 );
 GO
+-- The characteristics of an article (004 ArtikelMain's Merkmale grid, 087 Artikel_Merkmale_Elemente_Verarbeiten)
+-- and the heating-label supplier IDs (004 HeatingLabel_LiefernantenIDs, the supplier combo).
+IF OBJECT_ID(N'dbo.Artikel_Merkmale_Kopf') IS NULL
+CREATE TABLE [dbo].[Artikel_Merkmale_Kopf] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(255) NULL)
+GO
+IF OBJECT_ID(N'dbo.Artikel_Merkmale_Elemente') IS NULL
+CREATE TABLE [dbo].[Artikel_Merkmale_Elemente] ([Nummer] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [KopfID] INT NULL, [ArtikelID] INT NULL,
+    [Wert_Boolean] BIT NULL, [Wert_Text] NVARCHAR(MAX) NULL)
+GO
+IF OBJECT_ID(N'dbo.Heizungslabel_LieferantenID') IS NULL
+CREATE TABLE [dbo].[Heizungslabel_LieferantenID] ([LieferantenID] VARCHAR(50) NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(255) NULL)
+GO

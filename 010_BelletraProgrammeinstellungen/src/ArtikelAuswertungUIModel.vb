@@ -106,7 +106,7 @@ Public Class ArtikelAuswertungUIModel
                         ' Each comparison parses as (a = b) = True/False. This matches another row
                         ' (different ID) of the same article that already has the target Typ.
                         If Def.ID = ID = False AndAlso Def.ArtikelID = ArtikelID = True AndAlso Def.Typ = value = True Then
-                            EvrovanWpfMsgBox.ShowOK("Sie können den Typ nicht ändern, da der Zieltyp für diesen Artikel bereits vorhanden ist")
+                            EvrovanWpfMsgBox.ShowSimple("Sie können den Typ nicht ändern, da der Zieltyp für diesen Artikel bereits vorhanden ist", "", "OK")
                             ' _Typ was never changed. The write-back is queued to run after this
                             ' setter returns.
                             Application.Current.Dispatcher.BeginInvoke(Sub() SetAndNotify(_Typ, _Typ, Function() Typ))
@@ -144,14 +144,14 @@ Public Class ArtikelAuswertungUIModel
                         If Me.ParentList.Count > 0 Then
                             For Each auswahl As ArtikelAuswertungUIModel In Me.ParentList
                                 If auswahl.ID = ID = False AndAlso auswahl.isGutschein = True AndAlso auswahl.ArtikelID = ArtikelID = True Then
-                                    EvrovanWpfMsgBox.ShowOK("Sie können diesen Artikel nicht als Gutschein definieren, weil der selbe Artikel bereits als Einnahme definiert ist.")
+                                    EvrovanWpfMsgBox.ShowSimple("Sie können diesen Artikel nicht als Gutschein definieren, weil der selbe Artikel bereits als Einnahme definiert ist.", "", "OK")
                                     Application.Current.Dispatcher.BeginInvoke(Sub() SetAndNotify(_isGutschein, _isGutschein, Function() isGutschein))
                                     Exit Property
                                 End If
                             Next
                         End If
                     ElseIf Typ = 0 And value = True Then
-                        EvrovanWpfMsgBox.ShowOK("Einnahmen können nicht als Gutschein verwendet werden.")
+                        EvrovanWpfMsgBox.ShowSimple("Einnahmen können nicht als Gutschein verwendet werden.", "", "OK")
                         Application.Current.Dispatcher.BeginInvoke(Sub() SetAndNotify(_isGutschein, _isGutschein, Function() isGutschein))
                         Exit Property
                     End If

@@ -79,8 +79,8 @@ Public Class ArtikelAuswertungViewModel
         End Sub
     End Class
 
-    Private objArtikelAuswertungAdapter As Kasse_ArtikelFuerAbschlussTableAdapters.Kasse_ArtikelFuerAbschlussTableAdapter
-    Private dtArtikelAuswertungTable As Kasse_ArtikelFuerAbschluss.Kasse_ArtikelFuerAbschlussDataTable
+    Private objArtikelAuswertungAdapter As Quatero.Kasse.Daten.Kasse_ArtikelFuerAbschlussTableAdapters.Kasse_ArtikelFuerAbschlussTableAdapter
+    Private dtArtikelAuswertungTable As Quatero.Kasse.Daten.Kasse_ArtikelFuerAbschluss.Kasse_ArtikelFuerAbschlussDataTable
     Private _CmdRemove As UiDelegateCommand
     Private _CmdAdd As UiDelegateCommand
     Private _ArtikelAuswertungListe As ArtikelAuswertungUIModelCollection
@@ -93,7 +93,7 @@ Public Class ArtikelAuswertungViewModel
 
 
         If objArtikelAuswertungAdapter Is Nothing Then
-            objArtikelAuswertungAdapter = New Kasse_ArtikelFuerAbschlussTableAdapters.Kasse_ArtikelFuerAbschlussTableAdapter
+            objArtikelAuswertungAdapter = New Quatero.Kasse.Daten.Kasse_ArtikelFuerAbschlussTableAdapters.Kasse_ArtikelFuerAbschlussTableAdapter
         End If
 
         TypList.Add(New ArtikeltypModel(0, "Einnahme"))
@@ -106,7 +106,7 @@ Public Class ArtikelAuswertungViewModel
         Dim objArtikelAuswertungListe As New ArtikelAuswertungUIModelCollection
 
 
-        For Each objArtikelAuswertungRow As Kasse_ArtikelFuerAbschluss.Kasse_ArtikelFuerAbschlussRow In dtArtikelAuswertungTable.Rows
+        For Each objArtikelAuswertungRow As Quatero.Kasse.Daten.Kasse_ArtikelFuerAbschluss.Kasse_ArtikelFuerAbschlussRow In dtArtikelAuswertungTable.Rows
             Dim objUiModel As New ArtikelAuswertungUIModel
             With objUiModel
                 .EvrovanUIModelList = objArtikelAuswertungListe
@@ -214,7 +214,7 @@ Public Class ArtikelAuswertungViewModel
     Private Sub OnNewItemInert(ByVal newItem As ArtikelAuswertungUIModel)
         Try
             ' Only ID and ArtikelID are copied into the new row.
-            Dim objNewSchublade As Kasse_ArtikelFuerAbschluss.Kasse_ArtikelFuerAbschlussRow = dtArtikelAuswertungTable.NewRow
+            Dim objNewSchublade As Quatero.Kasse.Daten.Kasse_ArtikelFuerAbschluss.Kasse_ArtikelFuerAbschlussRow = dtArtikelAuswertungTable.NewRow
             objNewSchublade.ID = newItem.ID
             objNewSchublade.ArtikelID = newItem.ArtikelID
             dtArtikelAuswertungTable.AddKasse_ArtikelFuerAbschlussRow(objNewSchublade)
@@ -228,7 +228,7 @@ Public Class ArtikelAuswertungViewModel
 
         ' Finds the row by its primary key ID. If no row is found, nothing is deleted, and Update
         ' writes only this one row.
-        Dim objDeletedAuswertung As Kasse_ArtikelFuerAbschluss.Kasse_ArtikelFuerAbschlussRow = dtArtikelAuswertungTable.FindByID(deletedItem.ID)
+        Dim objDeletedAuswertung As Quatero.Kasse.Daten.Kasse_ArtikelFuerAbschluss.Kasse_ArtikelFuerAbschlussRow = dtArtikelAuswertungTable.FindByID(deletedItem.ID)
 
         If Not objDeletedAuswertung Is Nothing Then
             objDeletedAuswertung.Delete()
@@ -242,7 +242,7 @@ Public Class ArtikelAuswertungViewModel
     ''' </summary>
     Private Sub OnItemChanged(ByVal itemChanged As ArtikelAuswertungUIModel, ByVal keys As EvrovanUIModelBase.PrimaryKeyPropertyCollection, ByVal dataField As String, ByVal value As Object)
         Try
-            Dim objChangedAuswertung As Kasse_ArtikelFuerAbschluss.Kasse_ArtikelFuerAbschlussRow = dtArtikelAuswertungTable.FindByID(itemChanged.ID)
+            Dim objChangedAuswertung As Quatero.Kasse.Daten.Kasse_ArtikelFuerAbschluss.Kasse_ArtikelFuerAbschlussRow = dtArtikelAuswertungTable.FindByID(itemChanged.ID)
             If Not objChangedAuswertung Is Nothing Then
                 objChangedAuswertung.BeginEdit()
                 objChangedAuswertung.Item(dataField) = value
@@ -369,7 +369,7 @@ Public Class ArtikelAuswertungViewModel
                 If isEinnahme = True AndAlso isAusgabe = True Then
                     'Beide vorhanden
                     'Nicht Hinzufügen
-                    EvrovanWpfMsgBox.ShowOK("Sie können den gleichen Artikel nicht nochmal anlegen, da dieser bereits als Einnahme und Ausgabe verwendet wird.")
+                    EvrovanWpfMsgBox.ShowSimple("Sie können den gleichen Artikel nicht nochmal anlegen, da dieser bereits als Einnahme und Ausgabe verwendet wird.", "", "OK")
                     Return
                 Else
                     If isEinnahme = False AndAlso isAusgabe = True Then .Typ = Kasse_Aussischt_Datentypen.Einnahme

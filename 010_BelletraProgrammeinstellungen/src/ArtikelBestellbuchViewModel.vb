@@ -8,7 +8,7 @@ Imports Quatero.Basis.Registry
 Imports Belletra.Basis.Variables.GlobalVar
 Imports Quatero.Basis.Vorgaben
 Imports Quatero.Basis.WPF
-Imports Belletra.Kasse.Daten
+Imports Quatero.Kasse.Daten
 Imports Belletra.POS.FiskalyConnector
 Imports Belletra.Programmeinstellungen.Schnittstellen
 

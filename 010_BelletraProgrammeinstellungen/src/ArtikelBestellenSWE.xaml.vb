@@ -17,7 +17,7 @@ End Class
     ''' Each setter persists its colour immediately. No change notification is raised.
     ''' </summary>
     Public Class ModelArtikelBestellenSWE
-      Inherits Basis.WPF.ViewModelNotifyPropertyChanged
+      Inherits Quatero.Basis.WPF.ViewModelNotifyPropertyChanged
       Implements ComponentModel.INotifyPropertyChanged
 
       Private objFarbeSWE_ID1 As Color
@@ -32,7 +32,7 @@ End Class
           objFarbeSWE_ID1 = value
           ' The value is written through VorgabeStr as the decimal text of the Win32 colour, and
           ' the constructor reads it with VorgabeInt. Alpha is not kept.
-          Basis.Vorgaben.VorgabeStr.SaveVorgabewert("SWE_BestPosMarker1Farbe", CStr(System.Drawing.ColorTranslator.ToWin32(Basis.WPF.VisualTools.ToColor(value))))
+          Quatero.Basis.Vorgaben.VorgabeStr.SaveVorgabewert("SWE_BestPosMarker1Farbe", CStr(System.Drawing.ColorTranslator.ToWin32(Quatero.Basis.WPF.VisualTools.ToColor(value))))
         End Set
       End Property
 
@@ -42,7 +42,7 @@ End Class
         End Get
         Set(value As Color)
           objFarbeSWE_ID2 = value
-          Basis.Vorgaben.VorgabeStr.SaveVorgabewert("SWE_BestPosMarker2Farbe", CStr(System.Drawing.ColorTranslator.ToWin32(Basis.WPF.VisualTools.ToColor(value))))
+          Quatero.Basis.Vorgaben.VorgabeStr.SaveVorgabewert("SWE_BestPosMarker2Farbe", CStr(System.Drawing.ColorTranslator.ToWin32(Quatero.Basis.WPF.VisualTools.ToColor(value))))
         End Set
       End Property
 
@@ -53,7 +53,7 @@ End Class
         Set(value As Color)
           ' Here the save runs before the field update. If saving throws, the field keeps its old
           ' value, unlike markers 1 and 2.
-          Basis.Vorgaben.VorgabeStr.SaveVorgabewert("SWE_BestPosMarker3Farbe", CStr(System.Drawing.ColorTranslator.ToWin32(Basis.WPF.VisualTools.ToColor(value))))
+          Quatero.Basis.Vorgaben.VorgabeStr.SaveVorgabewert("SWE_BestPosMarker3Farbe", CStr(System.Drawing.ColorTranslator.ToWin32(Quatero.Basis.WPF.VisualTools.ToColor(value))))
           objFarbeSWE_ID3 = value
         End Set
       End Property
@@ -70,8 +70,8 @@ End Class
       Public Sub New()
         Dim CC As New Windows.Media.BrushConverter
 
-        objFarbeSWE_ID1 = Basis.WPF.VisualTools.GetWPFColor(Basis.Vorgaben.VorgabeInt.GetVorgabewert("SWE_BestPosMarker1Farbe", 8421631))
-        objFarbeSWE_ID2 = Basis.WPF.VisualTools.GetWPFColor(Basis.Vorgaben.VorgabeInt.GetVorgabewert("SWE_BestPosMarker2Farbe", 248572))
-        objFarbeSWE_ID3 = Basis.WPF.VisualTools.GetWPFColor(Basis.Vorgaben.VorgabeInt.GetVorgabewert("SWE_BestPosMarker3Farbe", 12713921))
+        objFarbeSWE_ID1 = Quatero.Basis.WPF.VisualTools.GetWPFColor(Quatero.Basis.Vorgaben.VorgabeInt.GetVorgabewert("SWE_BestPosMarker1Farbe", 8421631))
+        objFarbeSWE_ID2 = Quatero.Basis.WPF.VisualTools.GetWPFColor(Quatero.Basis.Vorgaben.VorgabeInt.GetVorgabewert("SWE_BestPosMarker2Farbe", 248572))
+        objFarbeSWE_ID3 = Quatero.Basis.WPF.VisualTools.GetWPFColor(Quatero.Basis.Vorgaben.VorgabeInt.GetVorgabewert("SWE_BestPosMarker3Farbe", 12713921))
       End Sub
     End Class

@@ -13,7 +13,7 @@ End Class
 ''' settings immediately, so no separate save step exists.
 ''' </summary>
 Public Class ModelArtikelBestellenWarEingang
-    Inherits Basis.WPF.ViewModelNotifyPropertyChanged
+    Inherits Quatero.Basis.WPF.ViewModelNotifyPropertyChanged
     Implements System.ComponentModel.INotifyPropertyChanged
 
     Private objFarbeSWE_ID1, objFarbeSWE_ID2, objFarbeSWE_ID3 As System.Windows.Media.Color
@@ -25,7 +25,7 @@ Public Class ModelArtikelBestellenWarEingang
             objFarbeSWE_ID1 = value
             ' The value is stored as the integer from ColorTranslator.ToWin32, the same form the
             ' constructor reads back through VorgabeInt.
-            Call Basis.Vorgaben.VorgabeStr.SaveVorgabewert("SWE_BestPosMarker1Farbe", CStr(System.Drawing.ColorTranslator.ToWin32(Basis.WPF.VisualTools.ToColor(value))))
+            Call Quatero.Basis.Vorgaben.VorgabeStr.SaveVorgabewert("SWE_BestPosMarker1Farbe", CStr(System.Drawing.ColorTranslator.ToWin32(Quatero.Basis.WPF.VisualTools.ToColor(value))))
         End Set
     End Property
     Public Property SWE_BestPosMarker2Farbe As System.Windows.Media.Color
@@ -34,7 +34,7 @@ Public Class ModelArtikelBestellenWarEingang
         End Get
         Set(value As System.Windows.Media.Color)
             objFarbeSWE_ID2 = value
-            Call Basis.Vorgaben.VorgabeStr.SaveVorgabewert("SWE_BestPosMarker2Farbe", CStr(System.Drawing.ColorTranslator.ToWin32(Basis.WPF.VisualTools.ToColor(value))))
+            Call Quatero.Basis.Vorgaben.VorgabeStr.SaveVorgabewert("SWE_BestPosMarker2Farbe", CStr(System.Drawing.ColorTranslator.ToWin32(Quatero.Basis.WPF.VisualTools.ToColor(value))))
         End Set
     End Property
     Public Property SWE_BestPosMarker3Farbe As System.Windows.Media.Color
@@ -43,7 +43,7 @@ Public Class ModelArtikelBestellenWarEingang
             Return CType(System.Windows.Media.ColorConverter.ConvertFromString(objFarbeSWE_ID3.ToString), System.Windows.Media.Color)
         End Get
         Set(value As System.Windows.Media.Color)
-            Call Basis.Vorgaben.VorgabeStr.SaveVorgabewert("SWE_BestPosMarker3Farbe", CStr(System.Drawing.ColorTranslator.ToWin32(Basis.WPF.VisualTools.ToColor(value))))
+            Call Quatero.Basis.Vorgaben.VorgabeStr.SaveVorgabewert("SWE_BestPosMarker3Farbe", CStr(System.Drawing.ColorTranslator.ToWin32(Quatero.Basis.WPF.VisualTools.ToColor(value))))
             objFarbeSWE_ID3 = value
         End Set
     End Property
@@ -62,9 +62,9 @@ Public Class ModelArtikelBestellenWarEingang
         Dim converter As System.Windows.Media.BrushConverter = New System.Windows.Media.BrushConverter
         ' The defaults apply only while no value is stored under these keys, and they use the same
         ' Win32 integer form.
-        objFarbeSWE_ID1 = Basis.WPF.VisualTools.GetWPFColor(Basis.Vorgaben.VorgabeInt.GetVorgabewert("SWE_BestPosMarker1Farbe", CInt(&H8080FF)))
-        objFarbeSWE_ID2 = Basis.WPF.VisualTools.GetWPFColor(Basis.Vorgaben.VorgabeInt.GetVorgabewert("SWE_BestPosMarker2Farbe", CInt(&H3CAFC)))
-        objFarbeSWE_ID3 = Basis.WPF.VisualTools.GetWPFColor(Basis.Vorgaben.VorgabeInt.GetVorgabewert("SWE_BestPosMarker3Farbe", CInt(&HC1FFC1)))
+        objFarbeSWE_ID1 = Quatero.Basis.WPF.VisualTools.GetWPFColor(Quatero.Basis.Vorgaben.VorgabeInt.GetVorgabewert("SWE_BestPosMarker1Farbe", CInt(&H8080FF)))
+        objFarbeSWE_ID2 = Quatero.Basis.WPF.VisualTools.GetWPFColor(Quatero.Basis.Vorgaben.VorgabeInt.GetVorgabewert("SWE_BestPosMarker2Farbe", CInt(&H3CAFC)))
+        objFarbeSWE_ID3 = Quatero.Basis.WPF.VisualTools.GetWPFColor(Quatero.Basis.Vorgaben.VorgabeInt.GetVorgabewert("SWE_BestPosMarker3Farbe", CInt(&HC1FFC1)))
     End Sub
 
 End Class

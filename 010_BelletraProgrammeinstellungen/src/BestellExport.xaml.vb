@@ -46,7 +46,7 @@ Public Class BenutzerdefinierteBestellProfileView
 
     Private Sub btnHinzufügen_Click(sender As Object, e As Windows.RoutedEventArgs)
         If Quatero.Basis.Datentypen.UtilString.IsStringLeer(tbProfilname.Text) = True Then
-            WPF.EvrovanWpfMsgBox.ShowOK("Es wurde kein gültiger Profilname eingetragen")
+            WPF.EvrovanWpfMsgBox.ShowSimple("Es wurde kein gültiger Profilname eingetragen", "", "OK")
             Return
         End If
 
@@ -56,7 +56,7 @@ Public Class BenutzerdefinierteBestellProfileView
         Dim objtblExport As tblVorgabewerteBestellExport.VorgabewerteBestellExportDataTable = objtaExport.GetDataByZielFormat(tbProfilname.Text)
         If Not objtblExport Is Nothing Then
             If objtblExport.Rows.Count > 0 Then
-                WPF.EvrovanWpfMsgBox.ShowOK("Das Profil ist bereits an anderer Stelle vergeben. Bitte anderen Profilnamen wählen")
+                WPF.EvrovanWpfMsgBox.ShowSimple("Das Profil ist bereits an anderer Stelle vergeben. Bitte anderen Profilnamen wählen", "", "OK")
                 Exit Sub
             End If
         End If

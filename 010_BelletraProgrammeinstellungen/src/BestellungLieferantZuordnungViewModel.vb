@@ -4,7 +4,7 @@ Imports System.Windows.Controls
 Imports System.Windows.Input
 Imports Quatero.Basis
 Imports Quatero.Basis.Forms
-Imports Belletra.Basis.tblArtikel_BestellungLieferantZuordnenTableAdapters
+Imports LiBraS.Artikel.Datenzugriff.tblArtikel_BestellungLieferantZuordnenTableAdapters
 Imports Quatero.Basis.WPF
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
@@ -17,7 +17,7 @@ Public Class BestellungLieferantZuordnungViewModel
     Inherits ViewModelNotifyPropertyChanged
 
     Dim objLieferantZuordnenAdapter As Artikel_BestellungLieferantZuordnenTableAdapter
-    Dim dtLieferantZuordnenTable As tblArtikel_BestellungLieferantZuordnen.Artikel_BestellungLieferantZuordnenDataTable
+    Dim dtLieferantZuordnenTable As LiBraS.Artikel.Datenzugriff.tblArtikel_BestellungLieferantZuordnen.Artikel_BestellungLieferantZuordnenDataTable
 
     Sub New()
 
@@ -31,7 +31,7 @@ Public Class BestellungLieferantZuordnungViewModel
         ' The loaded rows are added before any handler is attached, so filling the list creates no
         ' extra DataTable rows.
         Dim newObservableCollection As New BestellungLieferantZuordnungCollection()
-        For Each dtRow As tblArtikel_BestellungLieferantZuordnen.Artikel_BestellungLieferantZuordnenRow In dtLieferantZuordnenTable.Rows
+        For Each dtRow As LiBraS.Artikel.Datenzugriff.tblArtikel_BestellungLieferantZuordnen.Artikel_BestellungLieferantZuordnenRow In dtLieferantZuordnenTable.Rows
             Dim objNewSeite As New BestellungLieferantUIModel With {
                 .EvrovanUIModelList = newObservableCollection,
                 .LieferantNr = dtRow.LieferantNr,
@@ -45,7 +45,7 @@ Public Class BestellungLieferantZuordnungViewModel
         ' Try, and that item gets no row.
         AddHandler newObservableCollection.ItemAdded, Sub(newItem As BestellungLieferantUIModel)
                                                           Try
-                                                              Dim objNewRow As tblArtikel_BestellungLieferantZuordnen.Artikel_BestellungLieferantZuordnenRow = dtLieferantZuordnenTable.NewRow()
+                                                              Dim objNewRow As LiBraS.Artikel.Datenzugriff.tblArtikel_BestellungLieferantZuordnen.Artikel_BestellungLieferantZuordnenRow = dtLieferantZuordnenTable.NewRow()
                                                               objNewRow.LieferantNr = 0
                                                               objNewRow.BestBeiLieferant = 0
                                                               dtLieferantZuordnenTable.AddArtikel_BestellungLieferantZuordnenRow(objNewRow)
@@ -124,7 +124,7 @@ Public Class BestellungLieferantZuordnungViewModel
                                                                Return
                                                            End If
 
-                                                           Dim result As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Soll der Datensatz wirklich gelöscht werden?", EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.ActivateRadioDelete, "Löschen", "Nicht löschen", "ProgEinstellungen", "Löschen", "Datensatz löschen Frage")
+                                                           Dim result As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Soll der Datensatz wirklich gelöscht werden?", EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.DialogLoeschen, "Löschen", "Nicht löschen", "ProgEinstellungen", "Löschen", "Datensatz löschen Frage")
 
                                                            If result = EvrovanMsgBoxResult.EvrovanYes Then
 

@@ -27,7 +27,7 @@ Public Class BestellungenViewModel : Inherits ViewModelNotifyPropertyChanged
         End Get
         Set(value As Boolean)
             If Object.Equals(_DruckengineVerwenden, value) Then Return
-            SetAndNotify(False, _DruckengineVerwenden, value, Function() DruckengineVerwenden)
+            SetAndNotify(_DruckengineVerwenden, value, Function() DruckengineVerwenden)
             ' DruckengineVerwendenVisibility depends on this flag, so its binding is refreshed
             ' here.
             ToggleGroupBoxVisiblity()
@@ -40,7 +40,7 @@ Public Class BestellungenViewModel : Inherits ViewModelNotifyPropertyChanged
         End Get
         Set(value As IEnumerable)
             If _BestellvorlagenList Is value Then Return
-            SetAndNotify(False, _BestellvorlagenList, value, Function() BestellvorlagenList)
+            SetAndNotify(_BestellvorlagenList, value, Function() BestellvorlagenList)
         End Set
     End Property
 

@@ -8,7 +8,7 @@ Imports Quatero.Basis.Datentypen
 Imports Belletra.Basis.Variables
 Imports Quatero.Basis.Vorgaben
 Imports Quatero.Basis.WPF
-Imports BelleTra.Kasse
+Imports Quatero.Kasse
 
 Public Class BuchbutlerViewModel
     Inherits ViewModelNotifyPropertyChanged
@@ -377,7 +377,7 @@ Public Class BuchbutlerViewModel
         If Not "".Equals(SAdr) Then
             ' CInt throws on a value that is not numeric, so BuchbutlerAdressNr must hold a whole
             ' number.
-            Dim Lieferant = New BelleTra.Adressen.Adresse(CInt(SAdr), BelleTra.Adressen.AdrGruppe.Lieferant)
+            Dim Lieferant = New BelleTra.Adressen.Adresse(CInt(SAdr), BelleTra.Adressen.Allgemein.AdrGruppe.Lieferant)
             If Lieferant IsNot Nothing Then
                 ' The record is read before VerkehrsNr is used. A NULL number becomes an empty
                 ' string and falls through to the check below.

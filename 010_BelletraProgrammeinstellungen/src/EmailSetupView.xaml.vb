@@ -569,9 +569,9 @@ Public Class EmailSetupViewModel
                                                                                                 ' exception from sendSMTPMailEdit is not caught in
                                                                                                 ' this lambda.
                                                                                                 If b Then
-                                                                                                    Quatero.Basis.WPF.EvrovanWpfMsgBox.ShowOK("Die Testemail wurde erfolgreich versendet. Bitte prüfen Sie, ob im Posteingang Ihres Email-Programms die Test-Email angekommen ist.", "Test Email", Quatero.Basis.WPF.EvrovanWpfMsgBox.MsgBoxStyle.Information)
+                                                                                                    Quatero.Basis.WPF.EvrovanWpfMsgBox.ShowSimple("Die Testemail wurde erfolgreich versendet. Bitte prüfen Sie, ob im Posteingang Ihres Email-Programms die Test-Email angekommen ist.", "Test Email", "OK")
                                                                                                 Else
-                                                                                                    Quatero.Basis.WPF.EvrovanWpfMsgBox.ShowOK("Fehler beim Versenden der Test-Email.", "Test Email", Quatero.Basis.WPF.EvrovanWpfMsgBox.MsgBoxStyle.Fehler)
+                                                                                                    Quatero.Basis.WPF.EvrovanWpfMsgBox.ShowSimple("Fehler beim Versenden der Test-Email.", "Test Email", "OK")
                                                                                                 End If
 
                                                                                             End Sub)

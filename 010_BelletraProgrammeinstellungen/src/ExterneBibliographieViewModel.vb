@@ -1368,9 +1368,9 @@ Public Class ExterneBibliographieViewModel
                           Artikelimport.Verkehrsnummer = VKNrKNV
 
                           If Artikelimport.OpenDatabase() Then
-                              EvrovanWpfMsgBox.ShowOK("Zugangsdaten erfolgreich getestet")
+                              EvrovanWpfMsgBox.ShowSimple("Zugangsdaten erfolgreich getestet", "", "OK")
                           Else
-                              EvrovanWpfMsgBox.ShowOK("Zugangsdaten fehlerhaft")
+                              EvrovanWpfMsgBox.ShowSimple("Zugangsdaten fehlerhaft", "", "OK")
                           End If
                           Artikelimport.CloseDatabase()
                       End Sub)
@@ -1406,9 +1406,9 @@ Public Class ExterneBibliographieViewModel
                           Artikelimport.WebLogin = UserKOE
                           Artikelimport.WebPwd = PasswortKOE
                           If Artikelimport.OpenDatabase() Then
-                              EvrovanWpfMsgBox.ShowOK("Zugangsdaten erfolgreich getestet")
+                              EvrovanWpfMsgBox.ShowSimple("Zugangsdaten erfolgreich getestet", "", "OK")
                           Else
-                              EvrovanWpfMsgBox.ShowOK("Zugangsdaten fehlerhaft")
+                              EvrovanWpfMsgBox.ShowSimple("Zugangsdaten fehlerhaft", "", "OK")
                           End If
                           ' CloseDatabase is called whether or not the login succeeded.
                           Artikelimport.CloseDatabase()
@@ -1439,9 +1439,9 @@ Public Class ExterneBibliographieViewModel
                           Artikelimport.WebLogin = UserBratavan
                           Artikelimport.WebPwd = PasswortBratavan
                           If Artikelimport.OpenDatabase() Then
-                              EvrovanWpfMsgBox.ShowOK("Zugangsdaten erfolgreich getestet")
+                              EvrovanWpfMsgBox.ShowSimple("Zugangsdaten erfolgreich getestet", "", "OK")
                           Else
-                              EvrovanWpfMsgBox.ShowOK("Zugangsdaten fehlerhaft")
+                              EvrovanWpfMsgBox.ShowSimple("Zugangsdaten fehlerhaft", "", "OK")
                           End If
                           Artikelimport.CloseDatabase()
                       End Sub)
@@ -1463,10 +1463,10 @@ Public Class ExterneBibliographieViewModel
                           Artikelimport.WebLogin = UserUmbreit
                           Artikelimport.WebPwd = PasswortUmbreit
                           If Artikelimport.OpenDatabase() Then
-                              EvrovanWpfMsgBox.ShowOK("Zugangsdaten erfolgreich getestet")
+                              EvrovanWpfMsgBox.ShowSimple("Zugangsdaten erfolgreich getestet", "", "OK")
 
                           Else
-                              EvrovanWpfMsgBox.ShowOK("Zugangsdaten fehlerhaft")
+                              EvrovanWpfMsgBox.ShowSimple("Zugangsdaten fehlerhaft", "", "OK")
                           End If
                           Artikelimport.CloseDatabase()
                       End Sub)
@@ -1490,10 +1490,10 @@ Public Class ExterneBibliographieViewModel
                     ArtikelimportVLB.CDLogin = UserVLB
                     ArtikelimportVLB.CDPwd = PasswortVLB
                     If ArtikelimportVLB.OpenDatabase() Then
-                        EvrovanWpfMsgBox.ShowOK("Zugangsdaten erfolgreich getestet")
+                        EvrovanWpfMsgBox.ShowSimple("Zugangsdaten erfolgreich getestet", "", "OK")
 
                     Else
-                        EvrovanWpfMsgBox.ShowOK("Zugangsdaten fehlerhaft")
+                        EvrovanWpfMsgBox.ShowSimple("Zugangsdaten fehlerhaft", "", "OK")
                     End If
                     ArtikelimportVLB.CloseDatabase()
 

@@ -1,4 +1,4 @@
-Imports Belletra.Kasse.Daten
+Imports Quatero.Kasse.Daten
 Imports Quatero.Basis
 
 Public Class ExterneGeräteViewModel

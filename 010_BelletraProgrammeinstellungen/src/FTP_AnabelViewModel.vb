@@ -59,9 +59,9 @@ Public Class FTP_AnabelViewModel
             Return tmpPhone.TestZugangsdaten()
         End If
         If tmpPhone.TestZugangsdaten() Then
-            EvrovanWpfMsgBox.ShowOK("Verbindungstest über Bratavan Phone erfolgreich abgeschlossen", "", EvrovanWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Green)
+            EvrovanWpfMsgBox.ShowSimple("Verbindungstest über Bratavan Phone erfolgreich abgeschlossen", "", "OK")
         Else
-            EvrovanWpfMsgBox.ShowOK("Verbindungstest über Bratavan Phone fehlgeschlagen", "", EvrovanWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Red)
+            EvrovanWpfMsgBox.ShowSimple("Verbindungstest über Bratavan Phone fehlgeschlagen", "", "OK")
         End If
         Return False
     End Function
@@ -151,7 +151,7 @@ Public Class FTP_AnabelViewModel
     ''' </summary>
     Private Sub TestZugangsdaten(ByVal parameter As String)
         If Not FtpStammdatenEingetragen Then
-            EvrovanWpfMsgBox.ShowOK("Es wurden nicht alle notwendigen FTP Stammdaten eingetragen." & vbNewLine & "Verbindungstest wird abgebrochen.")
+            EvrovanWpfMsgBox.ShowSimple("Es wurden nicht alle notwendigen FTP Stammdaten eingetragen." & vbNewLine & "Verbindungstest wird abgebrochen.", "", "OK")
             Return
         End If
 
@@ -162,9 +162,9 @@ Public Class FTP_AnabelViewModel
         tmpFTP.setUserName(Loginname)
         tmpFTP.SetPassword(Passwort)
         If tmpFTP.simpleConnectionTest() Then
-            EvrovanWpfMsgBox.ShowOK($"Verbindungstest bei {parameter} erfolgreich abgeschlossen", "", EvrovanWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Green)
+            EvrovanWpfMsgBox.ShowSimple($"Verbindungstest bei {parameter} erfolgreich abgeschlossen", "", "OK")
         Else
-            EvrovanWpfMsgBox.ShowOK($"Verbindungstest bei {parameter} fehlgeschlagen", "", EvrovanWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Red)
+            EvrovanWpfMsgBox.ShowSimple($"Verbindungstest bei {parameter} fehlgeschlagen", "", "OK")
 
         End If
 
@@ -185,9 +185,9 @@ Public Class FTP_AnabelViewModel
 
         Using tmpLiBraS As New LiBraSBiblio.clsUmbreitAPI
             If tmpLiBraS.TestZentrallagerOlaZugangsdaten(Umbreit_OLA_Benutzer, Umbreit_OLA_Passwort, Umbreit_OLA_VKN) Then
-                EvrovanWpfMsgBox.ShowOK("Die Zugangsdaten für die OLA erfolgreich getestet.", "", EvrovanWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Green)
+                EvrovanWpfMsgBox.ShowSimple("Die Zugangsdaten für die OLA erfolgreich getestet.", "", "OK")
             Else
-                EvrovanWpfMsgBox.ShowOK("Die Zugangsdaten für die OLA sind fehlerhaft", "", EvrovanWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Red)
+                EvrovanWpfMsgBox.ShowSimple("Die Zugangsdaten für die OLA sind fehlerhaft", "", "OK")
             End If
         End Using
     End Sub
@@ -225,7 +225,7 @@ Public Class FTP_AnabelViewModel
         ' Tested first, with the current login and password against the new host, so nothing is
         ' asked or changed if the new server refuses them.
         If Not tmpFTP.simpleConnectionTest() Then
-            EvrovanWpfMsgBox.ShowOK("Der Zugang zum neuen FTP Server hat nicht funktioniert. Umstellung wird abgebrochen.", "Fehler", EvrovanWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Red)
+            EvrovanWpfMsgBox.ShowSimple("Der Zugang zum neuen FTP Server hat nicht funktioniert. Umstellung wird abgebrochen.", "Fehler", "OK")
             Exit Sub
         End If
 
@@ -247,7 +247,7 @@ Public Class FTP_AnabelViewModel
         End If
 
         If drBestellprofile Is Nothing Then
-            EvrovanWpfMsgBox.ShowOK("Kein Könemann Bestellprofil gefunden. Umstellung wird abgebrochen. Bitte ExampleSoft Informieren!", "Fehler", EvrovanWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Red)
+            EvrovanWpfMsgBox.ShowSimple("Kein Könemann Bestellprofil gefunden. Umstellung wird abgebrochen. Bitte ExampleSoft Informieren!", "Fehler", "OK")
             Exit Sub
         End If
 
@@ -255,10 +255,10 @@ Public Class FTP_AnabelViewModel
         Dim strVKN As String = drBestellprofile.VN_Eigen
         ' The code treats this value as "traffic number not stored" and stops the switch.
         If strVKN = "99999" Then
-            EvrovanWpfMsgBox.ShowOK("Die Verkehrsnummer im Könemann Bestellprofil ist nicht hinterlegt. Umstellung wird abgebrochen!", "Fehler", EvrovanWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Red)
+            EvrovanWpfMsgBox.ShowSimple("Die Verkehrsnummer im Könemann Bestellprofil ist nicht hinterlegt. Umstellung wird abgebrochen!", "Fehler", "OK")
             Exit Sub
         ElseIf strVKN <> Loginname Then
-            EvrovanWpfMsgBox.ShowOK($"Hinweis: Die Verkehrsnummer im Könemann Bestellprofil {strVKN} weicht vom FTP Benutzer {Loginname} ab. Eventuelle Korrektur notwendig!")
+            EvrovanWpfMsgBox.ShowSimple($"Hinweis: Die Verkehrsnummer im Könemann Bestellprofil {strVKN} weicht vom FTP Benutzer {Loginname} ab. Eventuelle Korrektur notwendig!", "", "OK")
         End If
 
 
@@ -283,7 +283,7 @@ Public Class FTP_AnabelViewModel
                 ' Tested without a message box, so only the abort message below is shown on
                 ' failure. With False the real test result is returned.
                 If Not TestBratavanPhone(False) Then
-                    EvrovanWpfMsgBox.ShowOK("Der Phone-Zugang für Könemann funktioniert leider nicht. Umstellung wird abgebrochen", "Fehler", EvrovanWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Red)
+                    EvrovanWpfMsgBox.ShowSimple("Der Phone-Zugang für Könemann funktioniert leider nicht. Umstellung wird abgebrochen", "Fehler", "OK")
                     Exit Sub
                 Else
                     PhoneAPI_on_1 = True
@@ -320,7 +320,7 @@ Public Class FTP_AnabelViewModel
             End If
         End If
 
-        EvrovanWpfMsgBox.ShowOK($"Der neue Bestellserver von Könemann wurde erfolgreich aktiviert.{vbNewLine}Alle Zugangsdaten wurden getestet und funktionieren.", "PERFEKT", EvrovanWpfMsgBox.MsgBoxStyle.msgboxstyleOK_Green)
+        EvrovanWpfMsgBox.ShowSimple($"Der neue Bestellserver von Könemann wurde erfolgreich aktiviert.{vbNewLine}Alle Zugangsdaten wurden getestet und funktionieren.", "PERFEKT", "OK")
 
         ' The support ticket is sent only outside the debugger and not on a developer machine.
         If Not Debugger.IsAttached AndAlso GlobalVar.isEntwicklerPC = False Then
@@ -339,7 +339,7 @@ Public Class FTP_AnabelViewModel
     ''' keep their values.
     ''' </summary>
     Private Sub StandardwerteWiederherstellen(ByVal parameter As String)
-        If EvrovanMsgBox.Show("Sind Sie sicher, dass die Standardwerte gesetzt werden sollen? Die bisherige Konfiguration wird dadurch eventuell überschrieben und ist nicht wiederherstellbar.", EvrovanMsgBoxStyle.msgboxstyleOKCancel, "Standardwerte wiederherstellen", "Abbrechen", "ProgEinstellungen", "VLBTIXView", "Standardwerte setzen") = EvrovanMsgBoxResult.msgboxresultOK Then
+        If EvrovanMsgBox.Show("Sind Sie sicher, dass die Standardwerte gesetzt werden sollen? Die bisherige Konfiguration wird dadurch eventuell überschrieben und ist nicht wiederherstellbar.", EvrovanMsgBoxStyle.msgboxstyleOKCancel, "Standardwerte wiederherstellen", "Abbrechen", "ProgEinstellungen", "VLBTIXView", "Standardwerte setzen") = EvrovanMsgBoxResult.EvrovanYes Then
             Select Case parameter
                 Case "Anabel"
                     Hostname = "transfer03.anabel.de"

@@ -5,7 +5,7 @@ Imports System.Windows.Input
 ''' </summary>
 Partial Public Class FTP_BridaVioView
     Inherits Schnittstellen.VorgabeViewControl
-    Private objBridaVio As Basis.Datenbank.SqlConnectResult
+    Private objBridaVio As Quatero.Basis.Datenbank.SqlConnectResult
 
     Public Sub New()
 
@@ -13,7 +13,7 @@ Partial Public Class FTP_BridaVioView
         InitializeComponent()
 
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
-        objBridaVio = Basis.Datenbank.SQLConnect.GetDataEdit("SELECT Warengruppen.Warengruppe, Warengruppen.Bezeichnung, Warengruppen.Maskenart FROM Warengruppen ORDER BY Warengruppen.Warengruppe;")
+        objBridaVio = Quatero.Basis.Datenbank.SQLConnect.GetDataEdit("SELECT Warengruppen.Warengruppe, Warengruppen.Bezeichnung, Warengruppen.Maskenart FROM Warengruppen ORDER BY Warengruppen.Warengruppe;")
         ' If the query returns Nothing, both combo boxes are left without items.
         If Not objBridaVio Is Nothing Then
             WarGr7.ItemsSource = objBridaVio.DataTable.DefaultView

@@ -219,7 +219,7 @@ Public Class FTP_IBU_GelbeSeitenViewModel
         ' All three login values must be present before a client is created. The filter and local
         ' path are not checked.
         If FtpStammdatenEingetragen = False Then
-            EvrovanWpfMsgBox.ShowOK("Es wurden nicht alle notwendigen FTP Stammdaten eingetragen." & vbNewLine & "Verbindungstest wird abgebrochen.")
+            EvrovanWpfMsgBox.ShowSimple("Es wurden nicht alle notwendigen FTP Stammdaten eingetragen." & vbNewLine & "Verbindungstest wird abgebrochen.", "", "OK")
             Exit Sub
         End If
 
@@ -232,9 +232,9 @@ Public Class FTP_IBU_GelbeSeitenViewModel
 
         ' Only a pass or fail result is used; the user sees one of two messages.
         If ftp.simpleConnectionTest Then
-            EvrovanWpfMsgBox.ShowOK("Verbindungstest bei VLB Preisreferenz erfolgreich abgeschlossen")
+            EvrovanWpfMsgBox.ShowSimple("Verbindungstest bei VLB Preisreferenz erfolgreich abgeschlossen", "", "OK")
         Else
-            EvrovanWpfMsgBox.ShowOK("Verbindungstest bei VLB Preisreferenz fehlgeschlagen")
+            EvrovanWpfMsgBox.ShowSimple("Verbindungstest bei VLB Preisreferenz fehlgeschlagen", "", "OK")
         End If
 
     End Sub

@@ -28,7 +28,7 @@ Public Class FilialModulV2_FilialenView
                 ' Upper-casing the entry makes the password check ignore case.
                 Dim checkpassword = EvrovanEingabeBox.ShowPasswordEingabe("Bitte das Aktivierungs-Kennwort eintragen", "Bestellbuch Aktivierungs-Kennwort", "").ToUpper()
                 If checkpassword <> "AKTIVIERUNGSKENNWORT_PLATZHALTER" Then
-                    EvrovanWpfMsgBox.ShowOK(String.Format("Das Aktivierungs-Kennwort ist nicht korrekt.{0}Aktivierung wird abgebrochen", vbCrLf))
+                    EvrovanWpfMsgBox.ShowSimple(String.Format("Das Aktivierungs-Kennwort ist nicht korrekt.{0}Aktivierung wird abgebrochen", vbCrLf), "", "OK")
                     If DataContext IsNot Nothing Then
                         ' Clearing the bound property unchecks the box, which raises Unchecked
                         ' rather than this handler again.

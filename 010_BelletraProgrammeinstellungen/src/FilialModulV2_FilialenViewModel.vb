@@ -131,13 +131,13 @@ Public Class FilialModulV2_FilialenViewModel
                             ' The name lookup has its own Try so that a failed lookup is only
                             ' logged and the row is still inserted, with Name left unset.
                             Try
-                                Dim nameAdress As New Adressen.Adresse(newItem.AdressNrIntern, Adressen.AdrGruppe.Kunde)
+                                Dim nameAdress As New Adressen.Adresse(newItem.AdressNrIntern, Adressen.Allgemein.AdrGruppe.Kunde)
                                 If nameAdress.Exists Then
                                     nameAdress.Nachlesen()
                                     newFilialRow.Name = nameAdress.SuchName
                                 End If
                             Catch ex As Exception
-                                Logging.Info(Logging.LibrasModul.Adressen, $"Name konnte nicht festgestellt werden für Adresse: {newItem.AdressNrIntern}, Gruppe {Adressen.AdrGruppe.Kunde}")
+                                Logging.Info(Logging.LibrasModul.Adressen, $"Name konnte nicht festgestellt werden für Adresse: {newItem.AdressNrIntern}, Gruppe {Adressen.Allgemein.AdrGruppe.Kunde}")
                             End Try
 
                             Filialen.AddFilialModul2_FilialenRow(newFilialRow)
@@ -191,13 +191,13 @@ Public Class FilialModulV2_FilialenViewModel
                         changedFilialRow.AdressNrIntern = changedItem.AdressNrIntern
 
                         Try
-                            Dim nameAdress As New Adressen.Adresse(changedFilialRow.AdressNrIntern, Adressen.AdrGruppe.Kunde)
+                            Dim nameAdress As New Adressen.Adresse(changedFilialRow.AdressNrIntern, Adressen.Allgemein.AdrGruppe.Kunde)
                             If nameAdress.Exists Then
                                 nameAdress.Nachlesen()
                                 changedFilialRow.Name = nameAdress.SuchName
                             End If
                         Catch ex As Exception
-                            Logging.Info(Logging.LibrasModul.Adressen, $"Name konnte nicht festgestellt werden für Adresse: {changedFilialRow.AdressNrIntern}, Gruppe {Adressen.AdrGruppe.Kunde}")
+                            Logging.Info(Logging.LibrasModul.Adressen, $"Name konnte nicht festgestellt werden für Adresse: {changedFilialRow.AdressNrIntern}, Gruppe {Adressen.Allgemein.AdrGruppe.Kunde}")
                         End Try
 
                         changedFilialRow.FilialverbundAdressID = changedItem.FilialverbundAdressID
@@ -354,7 +354,7 @@ Public Class FilialModulV2_FilialenViewModel
                     ' The next FilialID is the current maximum plus one, so a stored maximum of
                     ' "7" gives 8. An empty table or an unparsable result leaves 0, so the first
                     ' branch gets ID 1.
-                    Dim maxFilialIDAsString As String = DMax("FilialID", "FilialModul2_Filialen", "1=1")
+                    Dim maxFilialIDAsString As String = Quatero.Basis.Datenbank.SQLConnect.DMax("FilialID", "FilialModul2_Filialen", "1=1")
 
                     Dim maxFilialID As Integer = 0
                     Try
@@ -402,8 +402,8 @@ Public Class FilialModulV2_FilialenViewModel
                     If SelectedFilialItem IsNot Nothing Then
 
                         Dim result As Quatero.Basis.Forms.EvrovanMsgBoxResult = Quatero.Basis.Forms.EvrovanMsgBox.Show("Soll die Filiale (" & Trim(UtilString.NZ(SelectedFilialItem.AdressNrIntern)) & ", " & Trim(UtilString.NZ(SelectedFilialItem.Name)) & ") gelöscht werden?",
-                                                                Quatero.Basis.Forms.EvrovanMsgBoxStyle.BtnDelete_BtnNotDelete_Ico_Question, "Löschen", "Nicht Löschen", "ProgEinstellungen", "TextLöschen", "Text löschen Frage")
-                        If result = Quatero.Basis.Forms.EvrovanMsgBoxResult.Btn1_Deleted Then
+                                                                Quatero.Basis.Forms.EvrovanMsgBoxStyle.DialogLoeschen, "Löschen", "Nicht Löschen", "ProgEinstellungen", "TextLöschen", "Text löschen Frage")
+                        If result = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
                             ' The database row is removed by the ItemDeleted handler attached in
                             ' New, not here.
                             FilialenListe.Remove(SelectedFilialItem)
@@ -644,7 +644,7 @@ Public Class FilialModulV2_FilialenViewModel
 
             Catch ex As Exception
 
-                Logging.Alert(Logging.LibrasModul.FilialModulV2, "Probleme bei Datenübernahme von Filialdaten", ex)
+                Logging.Alert(Logging.LibrasModul.Filialmodul, "Probleme bei Datenübernahme von Filialdaten", ex)
                 EvrovanWpfMsgBox.ShowSimple($"Ausnahme bei Verbindung zur externen Datenbank.{vbCrLf}Es konnten keine Daten übernommen werden.{vbCrLf}Details im Prorammlog.", "Filialdaten übernehmen", "OK")
 
             End Try

@@ -52,7 +52,7 @@ Else
 
 		' The first option deletes the local entries. If the deletion fails, the
 		' box is unchecked again and the setting stays off.
-		If iResult.Equals(WPF.EvrovanWpfMsgBox.DialogMsgResult.Erste_Option) Then
+		If iResult.Equals(WPF.EvrovanWpfMsgBox.FocusedButton.Button1) Then
 			If Not AdressenInteressenLoeschen() Then
 				InteressensabgleichAktivierenChkbox.IsChecked = False
 			Else
@@ -64,17 +64,17 @@ Else
 				Call InteressensbaumAnfordern()
 			End If
 
-		ElseIf iResult.Equals(WPF.EvrovanWpfMsgBox.DialogMsgResult.Zweite_Option) Then
+		ElseIf iResult.Equals(WPF.EvrovanWpfMsgBox.FocusedButton.Button2) Then
 			' Keeping the entries needs a second confirmation. Any answer other
 			' than the first option unchecks the box.
 			Dim iWarnWahl As Integer = WPF.EvrovanWpfMsgBox.Show("ProgrammEinstellungen", "InteressenLoeschenWarnung",
 															 "Möchten Sie wirklich die lokal gespeicherten Interessen beibehalten?" & vbNewLine &
 															 "Wenn der Interessensbaum nicht kompatibel ist, kann dies in allen Filialen zu falschen Interessenseinträgen führen.",
 															  "Warnung", "Ja, wirklich behalten", "Nein, abbrechen")
-			If iWarnWahl = WPF.EvrovanWpfMsgBox.DialogMsgResult.Erste_Option Then
+			If iWarnWahl = WPF.EvrovanWpfMsgBox.FocusedButton.Button1 Then
 				' This log entry records that syncing was switched on while local
 				' entries were kept.
-				Logging.Info(Logging.LibrasModul.FilialModul_V2, "Bentutzer hat trotz Warnung bestehende Interessen vor Aktivierung des Interessensabgleichs nicht gelöscht!")
+				Logging.Info(Logging.LibrasModul.Filialmodul, "Bentutzer hat trotz Warnung bestehende Interessen vor Aktivierung des Interessensabgleichs nicht gelöscht!")
 
 				'Vorgabe anpassen
 				VorgabeBool.SaveVorgabewert("FILIALMOD2_InteressenAbgleich", True)
@@ -106,7 +106,7 @@ Try
 
 	' TryCast gives Nothing instead of throwing when the loaded object does not
 	' implement IBelletraFilialmodul.
-	Dim eventStarter As Interfaces.IBelletraFilialmodul = TryCast(classLoader.GetInstanceByName("EventStarter"), Interfaces.IBelletraFilialmodul)
+	Dim eventStarter As Belletra.Basis.Interfaces.IBelletraFilialmodul = TryCast(classLoader.GetInstanceByName("EventStarter"), Belletra.Basis.Interfaces.IBelletraFilialmodul)
 
 	If eventStarter IsNot Nothing Then
 		eventStarter.InteressensbaumDatenAnfordern()
@@ -131,7 +131,7 @@ Try
 
 	Dim classLoader As New Datentypen.ClassLoader("Belletra.Filialmodul2.Events, Version=1.0.0.0, Culture=neutral")
 
-	Dim eventStarter As Interfaces.IBelletraFilialmodul = TryCast(classLoader.GetInstanceByName("EventStarter"), Interfaces.IBelletraFilialmodul)
+	Dim eventStarter As Belletra.Basis.Interfaces.IBelletraFilialmodul = TryCast(classLoader.GetInstanceByName("EventStarter"), Belletra.Basis.Interfaces.IBelletraFilialmodul)
 
 	If eventStarter IsNot Nothing Then
 		eventStarter.SendeInteressenDaten()
@@ -159,12 +159,12 @@ Dim sSql As String = "TRUNCATE TABLE [AdressenInteressen Neu]"
 SQLConnect.RunSql(sSql, True, True, 30)
 sSql = "TRUNCATE TABLE AdressenInteressen_Neu_Log"
 SQLConnect.RunSql(sSql, True, True, 30)
-WPF.EvrovanWpfMsgBox.ShowSimple("AdressenInteressen bereinigt.", "AdressenInteressen bereinigen")
+WPF.EvrovanWpfMsgBox.ShowSimple("AdressenInteressen bereinigt.", "AdressenInteressen bereinigen", "OK")
 blnDone = True
 Catch ex As Exception
-Logging.Alert(Logging.LibrasModul.FilialModul_V2, "Fehler bei Tabellenbereinigung AdressenInteressen", ex)
+Logging.Alert(Logging.LibrasModul.Filialmodul, "Fehler bei Tabellenbereinigung AdressenInteressen", ex)
 WPF.EvrovanWpfMsgBox.ShowSimple("AdressenInteressen konnten nicht bereinigt werden!" & _
-vbNewLine & "Bitte kontaktieren Sie den Musterfirma Support.", "AdressenInteressen bereinigen")
+vbNewLine & "Bitte kontaktieren Sie den Musterfirma Support.", "AdressenInteressen bereinigen", "OK")
 End Try
 Return blnDone
 End Function
@@ -335,13 +335,13 @@ Private Sub UpdateName()
 Try
 ' Name is replaced only when the address exists in group Filiale. Otherwise, or on
 ' an error, the previous name stays, and the failure is logged only at Info level.
-Dim adr = New Adressen.Adresse(AdressNrIntern, Adressen.AdrGruppe.Filiale)
+Dim adr = New Adressen.Adresse(AdressNrIntern, Adressen.Allgemein.AdrGruppe.Filiale)
 If adr.Exists Then
 	adr.Nachlesen()
 	Name = adr.SuchName
 End If
 Catch ex As Exception
-Logging.Info(Logging.LibrasModul.FilialModul_V2, $"Name konnte nicht festgestellt werden für Adresse: {AdressNrIntern}, Gruppe {Adressen.AdrGruppe.Filiale}")
+Logging.Info(Logging.LibrasModul.Filialmodul, $"Name konnte nicht festgestellt werden für Adresse: {AdressNrIntern}, Gruppe {Adressen.Allgemein.AdrGruppe.Filiale}")
 End Try
 End Sub
 

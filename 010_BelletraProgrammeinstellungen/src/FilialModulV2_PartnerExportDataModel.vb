@@ -58,7 +58,7 @@ Public Class FilialModulV2_PartnerExportDataModel
             'Test, ob alle FTP Daten eingetragen sind
             '----------------------------------------
             If Not FtpStammdatenEingetragen() Then
-                EvrovanWpfMsgBox.ShowOK(String.Format("Es wurden nicht alle notwendigen FTP Stammdaten eingetragen.{0}Verbindungstest wird abgebrochen.", vbCrLf))
+                EvrovanWpfMsgBox.ShowSimple(String.Format("Es wurden nicht alle notwendigen FTP Stammdaten eingetragen.{0}Verbindungstest wird abgebrochen.", vbCrLf), "", "OK")
                 Exit Sub
             End If
 
@@ -88,9 +88,9 @@ Public Class FilialModulV2_PartnerExportDataModel
             Dim ret As Boolean = LibrasFTP.simpleConnectionTest()
 
             If ret = True Then
-                EvrovanWpfMsgBox.ShowOK("Verbindungstest für PartnerExport/Import erfolgreich abgeschlossen", "", EvrovanWpfMsgBox.MsgBoxStyle.Information)
+                EvrovanWpfMsgBox.ShowSimple("Verbindungstest für PartnerExport/Import erfolgreich abgeschlossen", "", "OK")
             Else
-                EvrovanWpfMsgBox.ShowOK("Verbindungstest für PartnerExport/Import fehlgeschlagen", "", EvrovanWpfMsgBox.MsgBoxStyle.Error_)
+                EvrovanWpfMsgBox.ShowSimple("Verbindungstest für PartnerExport/Import fehlgeschlagen", "", "OK")
             End If
 
         End Sub

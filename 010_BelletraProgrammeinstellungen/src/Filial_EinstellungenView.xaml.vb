@@ -191,12 +191,12 @@ Public Class ModelFilial_Einstellungen
         ' The checks run in this order: registration, then whether online is active, then
         ' confirmation. Any of them cancels before anything is deleted.
         If Not Variables.GlobalVar.LiBraSRegistierung.FilialModul And Not System.Diagnostics.Debugger.IsAttached Then
-            EvrovanWpfMsgBox.ShowOK("Kein Filialmodul aktiv. Aktion wird abgebrochen.")
+            EvrovanWpfMsgBox.ShowSimple("Kein Filialmodul aktiv. Aktion wird abgebrochen.", "", "OK")
             Return
         End If
 
         If Not GutscheinOnline Then
-            EvrovanWpfMsgBox.ShowOK("Gutschein Online System ist nicht aktiv. Aktion wird abgebrochen")
+            EvrovanWpfMsgBox.ShowSimple("Gutschein Online System ist nicht aktiv. Aktion wird abgebrochen", "", "OK")
             Return
         End If
 

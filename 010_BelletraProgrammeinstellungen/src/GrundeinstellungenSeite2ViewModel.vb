@@ -2,7 +2,7 @@ Imports System.Runtime.CompilerServices
 Imports Quatero.Basis.Registry
 Imports Quatero.Basis.Vorgaben
 Imports Quatero.Basis.WPF
-Imports Belletra.Kasse.Daten
+Imports Quatero.Kasse.Daten
 
 ''' <summary>
 ''' Second settings page of the register. Loads the cash-entry mode and the two freely named payment
@@ -135,7 +135,7 @@ Public Class GrundeinstellungenSeite2ViewModel
                 If Not BeimLesen AndAlso Not ZahlungBereitsVerwendet(1) Then
                     m_Zahlung_Frei1_Lable = value
                 Else
-                    If Not BeimLesen Then EvrovanWpfMsgBox.ShowSimple("Die Zahlungsart wurde bereits verwendet, eine Änderung ist nicht mehr möglich", "Achtung")
+                    If Not BeimLesen Then EvrovanWpfMsgBox.ShowSimple("Die Zahlungsart wurde bereits verwendet, eine Änderung ist nicht mehr möglich", "Achtung", "OK")
                     value = m_Zahlung_Frei1_Lable
                 End If
                 SetAndNotify(m_Zahlung_Frei1_Lable, value, Function() Zahlung_Frei1_Lable)
@@ -157,7 +157,7 @@ Public Class GrundeinstellungenSeite2ViewModel
                 m_Zahlung_Frei1_Zugelassen = value
                 ' The warning appears only when the user enables the type, not when it is loaded
                 ' or disabled.
-                If Not BeimLesen AndAlso m_Zahlung_Frei1_Zugelassen Then EvrovanWpfMsgBox.ShowSimple("Bitte beachten Sie, dass die Bezeichnung der Zahlungsart nach der ersten Verwendung NICHT mehr änderbar ist", "Achtung")
+                If Not BeimLesen AndAlso m_Zahlung_Frei1_Zugelassen Then EvrovanWpfMsgBox.ShowSimple("Bitte beachten Sie, dass die Bezeichnung der Zahlungsart nach der ersten Verwendung NICHT mehr änderbar ist", "Achtung", "OK")
                 SetAndNotify(m_Zahlung_Frei1_Zugelassen, value, Function() Zahlung_Frei1_Zugelassen)
             End If
 
@@ -178,7 +178,7 @@ Public Class GrundeinstellungenSeite2ViewModel
                 If Not BeimLesen AndAlso Not ZahlungBereitsVerwendet(2) Then
                     m_Zahlung_Frei2_Lable = value
                 Else
-                    If Not BeimLesen Then EvrovanWpfMsgBox.ShowSimple("Die Zahlungsart wurde bereits verwendet, eine Änderung ist nicht mehr möglich", "Achtung")
+                    If Not BeimLesen Then EvrovanWpfMsgBox.ShowSimple("Die Zahlungsart wurde bereits verwendet, eine Änderung ist nicht mehr möglich", "Achtung", "OK")
                     value = m_Zahlung_Frei2_Lable
                 End If
                 SetAndNotify(m_Zahlung_Frei2_Lable, value, Function() Zahlung_Frei2_Lable)
@@ -198,7 +198,7 @@ Public Class GrundeinstellungenSeite2ViewModel
 
             If Not Equals(m_Zahlung_Frei2_Zugelassen, value) Then
                 m_Zahlung_Frei2_Zugelassen = value
-                If Not BeimLesen AndAlso m_Zahlung_Frei2_Zugelassen Then EvrovanWpfMsgBox.ShowSimple("Bitte beachten Sie, dass die Bezeichnung der Zahlungsart nach der ersten Verwendung NICHT mehr änderbar ist", "Achtung")
+                If Not BeimLesen AndAlso m_Zahlung_Frei2_Zugelassen Then EvrovanWpfMsgBox.ShowSimple("Bitte beachten Sie, dass die Bezeichnung der Zahlungsart nach der ersten Verwendung NICHT mehr änderbar ist", "Achtung", "OK")
                 SetAndNotify(m_Zahlung_Frei2_Zugelassen, value, Function() Zahlung_Frei2_Zugelassen)
             End If
         End Set

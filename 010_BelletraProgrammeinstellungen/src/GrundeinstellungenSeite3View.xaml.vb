@@ -1,5 +1,5 @@
 Imports System.Windows
-Imports Belletra.Kasse.Daten
+Imports Quatero.Kasse.Daten
 
 Public Class GrundeinstellungenSeite3View
     Inherits Schnittstellen.VorgabeViewControl

@@ -1,6 +1,6 @@
 Imports System.Windows
 Imports System.Windows.Controls
-Imports Belletra.Kasse.Daten
+Imports Quatero.Kasse.Daten
 Imports Belletra.Programmeinstellungen.Schnittstellen
 
 Public Class GrundeinstellungenView

@@ -14,14 +14,14 @@ Imports Quatero.Basis.WPF
 Public Class ImportEinstellungenViewModel
     Inherits ViewModelNotifyPropertyChanged
 
-    Dim objWarengruppenAdapter As tblWarengruppenTableAdapters.WarengruppenTableAdapter
-    Dim dtWarengruppenTable As tblWarengruppen.WarengruppenDataTable
+    Dim objWarengruppenAdapter As LiBraS.Artikel.Datenzugriff.tblWarengruppenTableAdapters.WarengruppenTableAdapter
+    Dim dtWarengruppenTable As LiBraS.Artikel.Datenzugriff.tblWarengruppen.WarengruppenDataTable
     Dim objVorgabewerteImportAdapter As tblVorgabewerteImportTableAdapters.VorgabewerteImportTableAdapter
     Dim dtVorgabewerteImportTable As tblVorgabewerteImport.VorgabewerteImportDataTable
 
     Public Sub New()
         If objWarengruppenAdapter Is Nothing Then
-            objWarengruppenAdapter = New tblWarengruppenTableAdapters.WarengruppenTableAdapter
+            objWarengruppenAdapter = New LiBraS.Artikel.Datenzugriff.tblWarengruppenTableAdapters.WarengruppenTableAdapter
         End If
         If objVorgabewerteImportAdapter Is Nothing Then
             objVorgabewerteImportAdapter = New tblVorgabewerteImportTableAdapters.VorgabewerteImportTableAdapter
@@ -34,7 +34,7 @@ Public Class ImportEinstellungenViewModel
 
         ' Product groups are copied into UI objects once at construction. Later changes in the
         ' database are not picked up while this screen is open.
-        For Each dt As tblWarengruppen.WarengruppenRow In dtWarengruppenTable.Rows
+        For Each dt As LiBraS.Artikel.Datenzugriff.tblWarengruppen.WarengruppenRow In dtWarengruppenTable.Rows
             Dim objTempItem As New WarengruppenObjekt
             objTempItem.Warengruppe = dt.Warengruppe
             objTempItem.Bezeichnung = dt.Bezeichnung

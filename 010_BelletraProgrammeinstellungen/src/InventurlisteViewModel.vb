@@ -2,7 +2,7 @@
 ''' Holds a single flag. SetAndNotify runs only when the value actually changes.
 ''' </summary>
 Public Class InventurlisteViewModel
-    Inherits Basis.WPF.ViewModelNotifyPropertyChanged
+    Inherits Quatero.Basis.WPF.ViewModelNotifyPropertyChanged
 
     Private _BruttoVK_Inventur As Boolean
     Public Property BruttoVK_Inventur As Boolean

@@ -2,7 +2,7 @@ Imports System.Windows.Input
 Imports Quatero.Basis
 Imports Quatero.Basis.Datentypen
 Imports BelleTra.Adressen.Allgemein
-Imports Belletra.Kasse.Daten
+Imports Quatero.Kasse.Daten
 Imports BelleTra.Adressen
 
 
@@ -89,7 +89,7 @@ Public Class KurztastenViewModel
     ''' </summary>
     Public ReadOnly Property Hintergrund_Tabelle_Selected As String
         Get
-            Return Belletra.Kasse.Daten.VorgabenVerwalten.globalVorgaben().Hintergrund_Tabelle_Selected
+            Return Quatero.Kasse.Daten.VorgabenVerwalten.globalVorgaben().Hintergrund_Tabelle_Selected
         End Get
     End Property
 

@@ -127,9 +127,9 @@ Public Class LänderBezeichnungenViewModel
                                                                          If selectedLänderUIModel Is Nothing Then
                                                                            MsgBox("Sie müssen einen Datensatz auswählen!", MsgBoxStyle.Information, "Quatero Programmeinstellungen - Hinweis")
                                                                          Else
-                                                                           Dim msgBoxResult As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Soll die Länderbezeichnung '" & UtilString.NZ(selectedLänderUIModel.Kennzeichen) & " - " & UtilString.NZ(selectedLänderUIModel.Bezeichnung) & "' gelöscht werden?", EvrovanMsgBoxStyle.YesNo Or EvrovanMsgBoxStyle.Empfehlung_Nein, "Löschen", "Nicht löschen", "ProgEinstellungen", "LänderBezLöschen", "Länderbezeichnung löschen Frage")
+                                                                           Dim msgBoxResult As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Soll die Länderbezeichnung '" & UtilString.NZ(selectedLänderUIModel.Kennzeichen) & " - " & UtilString.NZ(selectedLänderUIModel.Bezeichnung) & "' gelöscht werden?", EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.DefaultButtonNo, "Löschen", "Nicht löschen", "ProgEinstellungen", "LänderBezLöschen", "Länderbezeichnung löschen Frage")
 
-                                                                           If msgBoxResult = EvrovanMsgBoxResult.Yes Then
+                                                                           If msgBoxResult = EvrovanMsgBoxResult.EvrovanYes Then
                                                                              ' Removing the item through LänderList raises
                                                                              ' ItemDeleted, which marks the table row for
                                                                              ' deletion.

@@ -23,7 +23,7 @@ Public Class MainServiceProvider
         Dim wpfWin As MainWindow = MainWindow.CurrentProgramOptionsMainWindow
         ' With no settings window open, the call does nothing.
         If wpfWin IsNot Nothing Then
-            Belletra.Basis.WPF.UtilWindow.BringWindowToFront(wpfWin)
+            Quatero.Basis.WPF.UtilWindow.BringWindowToFront(wpfWin)
             wpfWin.Activate()
         End If
     End Sub

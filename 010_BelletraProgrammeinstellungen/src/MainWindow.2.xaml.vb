@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 
 Imports Belletra.Adressen.AdressenAllgemein
 Imports Belletra.Artikel.Allgemein
-Imports Belletra.Kasse
+Imports Quatero.Kasse
 Imports lorreZo
 Imports LibrasFTPDLL
 Imports Quatero.Basis

@@ -42,7 +42,7 @@ Partial Public Class MainWindow
         ' Each data library gets the connection string derived from ODBC_Connect, all set before
         ' InitializeComponent builds the window.
         Belletra.Faktura.Daten.DatenImportConnect.SetDBConnectString(Quatero.Basis.Datenbank.SQLConnect.GetConnectionString)
-        Belletra.Kasse.Daten.KasseConnect.SetDBConnectString(Quatero.Basis.Datenbank.SqlHilf.GetSQLADOString(Quatero.Basis.Registry.RegistryStr.GetSetting(Registry.RegistrySection.Allgemeine_Pfade, "ODBC_Connect"), False))
+        Quatero.Kasse.Daten.KasseConnect.SetDBConnectString(Quatero.Basis.Datenbank.SqlHilf.GetSQLADOString(Quatero.Basis.Registry.RegistryStr.GetSetting(Registry.RegistrySection.Allgemeine_Pfade, "ODBC_Connect"), False))
         LiBraS.Artikel.Datenzugriff.clsDBConnect.ConnectString = Quatero.Basis.Datenbank.SQLConnect.ConnectionString
 
 

@@ -296,7 +296,7 @@ Partial Public Class MainWindowModel
     End Property
 
     Private _CurrentContentView As Object
-    Public Property CurrentContentView() As Object Implements IContentController.CurrentContentView
+    Public Property CurrentContentView() As Object Implements IContentController.CurrentContentView, IMainWindowModel.CurrentContentView
         Get
             Return _CurrentContentView
         End Get
@@ -312,7 +312,7 @@ Partial Public Class MainWindowModel
     ''' Text des Navigatorelementes
     ''' </summary>
     Private _InfoLabelText As String
-    Public Property InfoLabelText As String
+    Public Property InfoLabelText As String Implements IMainWindowModel.InfoLabelText
         Get
             Return _InfoLabelText
         End Get
@@ -521,7 +521,7 @@ Partial Public Class MainWindowModel
 
 #End Region
 
-    Public Function VSZTGetSelectedTreeItemText()
+    Public Function VSZTGetSelectedTreeItemText() Implements IMainWindowModel.VSZTGetSelectedTreeItemText
 
         If CurrentNavigatorTree Is Nothing OrElse CurrentNavigatorTree.EvrovanSelectedItem Is Nothing Then Return Nothing
 

@@ -1,5 +1,5 @@
-Imports Belletra.Basis.tblAuftrag_Formular_Neu
-Imports Belletra.Basis.tblAuftrag_Formular_NeuTableAdapters
+Imports Quatero.Basis.DataSets.tblAuftrag_Formular_Neu
+Imports Quatero.Basis.DataSets.tblAuftrag_Formular_NeuTableAdapters
 Imports Quatero.Basis.WPF
 
 Public Class ModelRemissionDruck

@@ -234,9 +234,9 @@ Public Class ModulversionViewModel
                             If SelectedValueELSV2 = 0 Then
                                 Dim ergebnis = EvrovanWpfMsgBox.Show("Vorgaben", "Bestellbuch V2", "Achtung: Die Das Bestellbuch 2.0 funktioniert nur wenn auch ELS V2 aktiv ist. Soll ELS V2 ebenfalls aktiviert werden?",
                                                                  "Bestellbuch 2.0", "ELS 2.0 aktivieren", "Abbrechen",
-                                                                 EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.Keine, EvrovanWpfMsgBox.FocusedButton.btn2, EvrovanWpfMsgBox.MsgBoxStyle.Standard)
+                                                                 EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.KeineSpeichermöglichkeit, EvrovanWpfMsgBox.FocusedButton.Button2)
 
-                                If ergebnis = EvrovanWpfMsgBox.Buttons.btn2 Then
+                                If ergebnis = EvrovanWpfMsgBox.FocusedButton.Button2 Then
                                     System.Windows.Application.Current.Dispatcher.BeginInvoke(Sub()
                                                                                                   SetAndNotify(_SelectedValueBestellbuch, _SelectedValueBestellbuch, Function() SelectedValueBestellbuch)
                                                                                               End Sub)
@@ -253,9 +253,9 @@ Public Class ModulversionViewModel
                             ' V2 stays on.
                             Dim result = EvrovanWpfMsgBox.Show("Vorgaben", "Bestellbuch V2", "Achtung: Die Das Bestellbuch 2.0 befindet sich aktuell im Teststadium (BETA). Wirklich fortfahren",
                                                                            "Bestellbuch 2.0", "Bestellbuch 2.0 aktivieren", "Abbrechen",
-                                                                           EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.Keine, EvrovanWpfMsgBox.FocusedButton.btn2, EvrovanWpfMsgBox.MsgBoxStyle.Standard)
+                                                                           EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.KeineSpeichermöglichkeit, EvrovanWpfMsgBox.FocusedButton.Button2)
 
-                            If result = EvrovanWpfMsgBox.Buttons.btn2 Then
+                            If result = EvrovanWpfMsgBox.FocusedButton.Button2 Then
                                 System.Windows.Application.Current.Dispatcher.BeginInvoke(Sub()
                                                                                               SetAndNotify(_SelectedValueBestellbuch, _SelectedValueBestellbuch, Function() SelectedValueBestellbuch)
                                                                                           End Sub)
@@ -294,8 +294,8 @@ Public Class ModulversionViewModel
                             ' stores -1.
                             Dim result = EvrovanWpfMsgBox.Show("Vorgaben", "Statistik V2", "Achtung: Die Statistik 2.0 befindet sich aktuell im Teststadium (BETA). Wirklich fortfahren",
                                "Statistik 2.0", "Statistik 2.0 aktivieren", "Abbrechen",
-                               EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.Keine, EvrovanWpfMsgBox.FocusedButton.btn2, EvrovanWpfMsgBox.MsgBoxStyle.Standard)
-                            If result = EvrovanWpfMsgBox.Buttons.btn2 Then
+                               EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.KeineSpeichermöglichkeit, EvrovanWpfMsgBox.FocusedButton.Button2)
+                            If result = EvrovanWpfMsgBox.FocusedButton.Button2 Then
                                 System.Windows.Application.Current.Dispatcher.BeginInvoke(Sub()
                                                                                               SetAndNotify(_SelectedValueStatistik, _SelectedValueStatistik, Function() SelectedValueStatistik)
                                                                                           End Sub)
@@ -323,8 +323,8 @@ Public Class ModulversionViewModel
                             ' of SWE.
                             Dim result = EvrovanWpfMsgBox.Show("Vorgaben", "SWE V2", "Achtung: Der Schnellwareneingang 2.0 befindet sich aktuell in einer 'So wird er sein' Ansichtsversion. Wirklich fortfahren",
                                "SWE 2.0", "SWE 2.0 aktivieren", "Abbrechen",
-                               EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.Keine, EvrovanWpfMsgBox.FocusedButton.btn2, EvrovanWpfMsgBox.MsgBoxStyle.Standard)
-                            If result = EvrovanWpfMsgBox.Buttons.btn2 Then
+                               EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.KeineSpeichermöglichkeit, EvrovanWpfMsgBox.FocusedButton.Button2)
+                            If result = EvrovanWpfMsgBox.FocusedButton.Button2 Then
                                 System.Windows.Application.Current.Dispatcher.BeginInvoke(Sub()
                                                                                               SetAndNotify(_SelectedValueSWE, _SelectedValueSWE, Function() SelectedValueSWE)
                                                                                           End Sub)
@@ -458,7 +458,7 @@ Public Class ModulversionViewModel
                                     ' The executable is missing at the registry path, so the
                                     ' switch is refused and rolled back. No wait window has been
                                     ' opened on this path.
-                                    EvrovanWpfMsgBox.ShowOK($"Die {GalrivikActiveExeName} aus dem ermittelten Startpfad {quellegalrivikStandalone} existiert nicht. Bitte informieren sie den DORDEREL Support")
+                                    EvrovanWpfMsgBox.ShowSimple($"Die {GalrivikActiveExeName} aus dem ermittelten Startpfad {quellegalrivikStandalone} existiert nicht. Bitte informieren sie den DORDEREL Support", "", "OK")
                                     System.Windows.Application.Current.Dispatcher.BeginInvoke(Sub()
                                                                                                   SetAndNotify(_SelectedValueGalrivikV2, _SelectedValueGalrivikV2, Function() SelectedValueGalrivikV2)
                                                                                                   Notify(Function() SelectedValueGalrivikV2)
@@ -467,7 +467,7 @@ Public Class ModulversionViewModel
                                 End If
 
                             Else
-                                EvrovanWpfMsgBox.ShowOK("ACHTUNG: Umstellung nicht erfolgreich. Bitte die alte GALRIVIK Version aktualisieren, GALRIVIK einmal starten, wieder schließen und die Umstellung wiederholen")
+                                EvrovanWpfMsgBox.ShowSimple("ACHTUNG: Umstellung nicht erfolgreich. Bitte die alte GALRIVIK Version aktualisieren, GALRIVIK einmal starten, wieder schließen und die Umstellung wiederholen", "", "OK")
                                 System.Windows.Application.Current.Dispatcher.BeginInvoke(Sub()
                                                                                               SetAndNotify(_SelectedValueGalrivikV2, _SelectedValueGalrivikV2, Function() SelectedValueGalrivikV2)
                                                                                               Notify(Function() SelectedValueGalrivikV2)
@@ -477,7 +477,7 @@ Public Class ModulversionViewModel
                             ' Reached only after a successful migration. The desktop link prompt
                             ' and the confirmation both come before the field is set to -1.
                             GenerateDesktopLink()
-                            EvrovanWpfMsgBox.ShowOK("GALRIVIK 2.0 wurde aktiviert. Sollte GALRIVIK ohne hinterlegte Datenbanken starten, wenden Sie sich bitte an den DORDEREL Support.")
+                            EvrovanWpfMsgBox.ShowSimple("GALRIVIK 2.0 wurde aktiviert. Sollte GALRIVIK ohne hinterlegte Datenbanken starten, wenden Sie sich bitte an den DORDEREL Support.", "", "OK")
                         End If
                 End Select
                 ' For -1 outside Loading this line is reached only after migration succeeded.
@@ -498,7 +498,7 @@ Public Class ModulversionViewModel
         Dim result = EvrovanWpfMsgBox.ShowSimple("Soll eins Desktopverknüpfung erstellt werden?", "GALRIVIK V2 Desktopverknüfung",
                                            "Verknüpfung auf Desktop erstellen", "Keine Verknüpfung erzeugen")
         ' Any result other than btn1 creates no link.
-        If result = EvrovanWpfMsgBox.Buttons.btn1 Then
+        If result = EvrovanWpfMsgBox.FocusedButton.Button1 Then
             LiBraSUpdateHandler.GenerateGALRIVIKDesktopLink(True)
         End If
     End Sub
@@ -546,8 +546,7 @@ Public Class ModulversionViewModel
                             ' Empty credentials or the placeholder XXXXX only produce a warning.
                             ' The switch is still stored.
                             If IsStringLeer(FTPUser) Or FTPUser = "XXXXX" Then
-                                EvrovanWpfMsgBox.ShowOK($"Achtung: Es wurden noch keine Zugangsdaten eingetragen unter{vbNewLine}""Modem.Best -> BAG/IBU Einstellungen-> GelebeSeiten / Preisreferenz"".{vbNewLine}{vbNewLine}Bitte Zugangsdaten eintragen, andernfalls kann der Preisreferenzfeed nicht funktionieren.",
-                                                       "Preisreferenzfeed 2.0")
+                                EvrovanWpfMsgBox.ShowSimple($"Achtung: Es wurden noch keine Zugangsdaten eingetragen unter{vbNewLine}""Modem.Best -> BAG/IBU Einstellungen-> GelebeSeiten / Preisreferenz"".{vbNewLine}{vbNewLine}Bitte Zugangsdaten eintragen, andernfalls kann der Preisreferenzfeed nicht funktionieren.", "Preisreferenzfeed 2.0", "OK")
                             End If
                         End If
                 End Select

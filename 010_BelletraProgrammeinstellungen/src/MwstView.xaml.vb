@@ -30,7 +30,7 @@ Public Class MwstViewModel
             If Object.Equals(_Halb, value) Then
                 Return
             End If
-            SetAndNotify(Function() Halb, _Halb, value)
+            SetAndNotify(_Halb, value, Function() Halb)
             ' The message comes first because the UPDATE below touches every Adressen row and can
             ' take some time.
             EvrovanWpfMsgBox.Show("Vorgaben", "MwstÄndern", "Datenbank wird nach dem Klicken auf OK aktualisiert, dieser Vorgang kann einige Sekunden dauern.", "Mwst Ändern", "OK")
@@ -51,7 +51,7 @@ Public Class MwstViewModel
             If Object.Equals(_Voll, value) Then
                 Return
             End If
-            SetAndNotify(Function() Voll, _Voll, value)
+            SetAndNotify(_Voll, value, Function() Voll)
             EvrovanWpfMsgBox.Show("Vorgaben", "MwstÄndern", "Datenbank wird nach dem Klicken auf OK aktualisiert, dieser Vorgang kann einige Sekunden dauern.", "Mwst Ändern", "OK")
             SQLConnect.RunSql("UPDATE Adressen SET LS_MWSTSatz_Voll = " + Replace(value / 100, ",", ".") + " WHERE LS_MWSTSatz_Voll <> " + Replace(value / 100, ",", "."), True, True, 30)
         End Set

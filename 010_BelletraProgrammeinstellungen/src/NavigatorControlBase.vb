@@ -14,7 +14,7 @@ Public Class NavigatorControlBase
     ''' </summary>
     Public Shared ReadOnly CurrentContentViewProperty As DependencyProperty = DependencyProperty.Register("CurrentContentView", GetType(Object), GetType(NavigatorControlBase), New PropertyMetadata(Nothing))
 
-    Public Property CurrentContentView() As Object
+    Public Property CurrentContentView() As Object Implements IContentController.CurrentContentView
         Get
             Return GetValue(CurrentContentViewProperty)
         End Get

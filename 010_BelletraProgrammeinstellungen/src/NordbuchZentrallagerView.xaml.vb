@@ -72,8 +72,7 @@ Inherits VorgabeViewControl
         If Not (
             Not UtilString.IsStringLeer(txtNordbuchHost.Text) AndAlso Not UtilString.IsStringLeer(txtNordbuchUser.Text)) _
             OrElse UtilString.IsStringLeer(pswtxt.Text) Then
-            EvrovanWpfMsgBox.ShowOK(
-                $"Es wurden nicht alle notwendigen FTP Stammdaten eingetragen.{vbNewLine}Verbindungstest wird abgebrochen.")
+            EvrovanWpfMsgBox.ShowSimple($"Es wurden nicht alle notwendigen FTP Stammdaten eingetragen.{vbNewLine}Verbindungstest wird abgebrochen.", "", "OK")
             Exit Sub
         End If
 
@@ -85,9 +84,9 @@ Inherits VorgabeViewControl
         FTPNord.SetPassword(pswtxt.Text)
 
         If FTPNord.simpleConnectionTest Then
-            EvrovanWpfMsgBox.ShowOK("Verbindungstest bei Nordbuch erfolgreich abgeschlossen")
+            EvrovanWpfMsgBox.ShowSimple("Verbindungstest bei Nordbuch erfolgreich abgeschlossen", "", "OK")
         Else
-            EvrovanWpfMsgBox.ShowOK("Verbindungstest bei Nordbuch fehlgeschlagen")
+            EvrovanWpfMsgBox.ShowSimple("Verbindungstest bei Nordbuch fehlgeschlagen", "", "OK")
         End If
     End Sub
 End Class

@@ -46,12 +46,12 @@ Public Class OnlineStatistikViewModel
             ' never prompts.
             If Not Loading Then
                 If Value Then
-                    Dim x As EvrovanWpfMsgBox.MsgBoxResult
+                    Dim x As Integer
                     x = EvrovanWpfMsgBox.Show("Form_Vorgabewerte_OnlineStatistik", "Daten aufbereiten",
                                               "Möchten Sie die Daten jetzt aufbereiten lassen. " &
                                               "Dieser Vorgang kann bis zu 45 Minuten dauern",
                                              "Daten aufbereiten", "Datei aufbauen", "Nicht aufbauen")
-                    If x = EvrovanWpfMsgBox.MsgBoxResult.Yes Then
+                    If x = EvrovanWpfMsgBox.FocusedButton.Button1 Then
                         Dim AccessAufruf = New EvrovanWpfAccessAufruf
                         ' Runs synchronously. The prompt warns that this can take up to 45
                         ' minutes.

@@ -117,7 +117,7 @@ Public Class PbsDeutschlandViewModel
                     SQLConnect.RunSql("UPDATE VorgabewerteBestellExport SET FormatAktiv=-1 where ZielFormat='PBSDeutsch'")
                     ' Only activation sets this default. Deactivation leaves it as it is.
                     VorgabeBool.SaveVorgabewert("PBSDeutschland_Import_VeBuchenImmerAufEinzelstück", True)
-                    EvrovanWpfMsgBox.ShowOK("ACHTUNG: Durch Aktivierung der PBS Deutschland Bestellschnittstelle werden alle von PBS Deutschland importierten Verpackungseinheiten IMMER auf das Einzelstück gebucht.")
+                    EvrovanWpfMsgBox.ShowSimple("ACHTUNG: Durch Aktivierung der PBS Deutschland Bestellschnittstelle werden alle von PBS Deutschland importierten Verpackungseinheiten IMMER auf das Einzelstück gebucht.", "", "OK")
                 Else
                     SQLConnect.RunSql("UPDATE Adressen SET Kunde_Deaktiv = -1 WHERE BarsortimentProfil = 11 AND Gruppe=3")
                     SQLConnect.RunSql("UPDATE VorgabewerteBestellExport SET FormatAktiv=0 where ZielFormat='PBSDeutsch'")
@@ -139,7 +139,7 @@ Public Class PbsDeutschlandViewModel
 
         ' Hostname, login and password must all be non-empty, or no connection is attempted.
         If Not FtpStammdatenEingetragen Then
-            EvrovanWpfMsgBox.ShowOK("Es wurden nicht alle notwendigen FTP Stammdaten eingetragen." & vbCrLf & "Verbindungstest wird abgebrochen.")
+            EvrovanWpfMsgBox.ShowSimple("Es wurden nicht alle notwendigen FTP Stammdaten eingetragen." & vbCrLf & "Verbindungstest wird abgebrochen.", "", "OK")
             Exit Sub
         End If
         Dim objLibrasFtp As New LibrasFTPDLL.LibrasFTPDLL
@@ -148,9 +148,9 @@ Public Class PbsDeutschlandViewModel
         objLibrasFtp.SetPassword(Me.Passwort)
 
         If objLibrasFtp.simpleConnectionTest = True Then
-            EvrovanWpfMsgBox.ShowOK($"Verbindungstest bei {parameter} erfolgreich abgeschlossen")
+            EvrovanWpfMsgBox.ShowSimple($"Verbindungstest bei {parameter} erfolgreich abgeschlossen", "", "OK")
         Else
-            EvrovanWpfMsgBox.ShowOK($"Verbindungstest bei {parameter} fehlgeschlagen")
+            EvrovanWpfMsgBox.ShowSimple($"Verbindungstest bei {parameter} fehlgeschlagen", "", "OK")
         End If
 
     End Sub

@@ -2,8 +2,8 @@ Imports Quatero.Basis
 Imports Quatero.Basis.App
 Imports Quatero.Basis.Vorgaben
 Imports Quatero.Basis.Datentypen
-Imports Belletra.Basis.tblAuftrag_Formular_Neu
-Imports Belletra.Basis.tblAuftrag_Formular_NeuTableAdapters
+Imports Quatero.Basis.DataSets.tblAuftrag_Formular_Neu
+Imports Quatero.Basis.DataSets.tblAuftrag_Formular_NeuTableAdapters
 Imports Quatero.Basis.WPF
 
 ''' <summary>

@@ -459,12 +459,12 @@ Public Class ProgrammdesignViewModel
                              Sub(ctrl)
 
                                  If EvrovanMsgBox.Show("Soll die Vorlage '" + Me.SelectedDesignVorlage.Name + "' gelöscht werden?",
-                                                    Quatero.Basis.forms.EvrovanMsgBoxStyle.YesNo Or
+                                                    Quatero.Basis.forms.EvrovanMsgBoxStyle.ButtonYesNo Or
                                                     evrovanMsgBoxStyle.DefaultButton2 Or
                                                      EvrovanMsgBoxStyle.Question, _
                                                              "Löschen", "Nicht löschen",
                                                             "ProgEinstellungen", "VorlageLöschen",
-                                                            "Vorlage löschen Frage") = EvrovanMsgBoxResult.Yes Then
+                                                            "Vorlage löschen Frage") = EvrovanMsgBoxResult.EvrovanYes Then
 
                                      'Datenbankeintrag entfernen
                                      Dim _objDbTableRemove As tblVorgabe_Design.Vorgabe_DesignRow = Me.dtVorgabeDesignTable.FindByID(Me.SelectedDesignVorlage.ID)

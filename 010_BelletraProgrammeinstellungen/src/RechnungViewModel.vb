@@ -89,7 +89,7 @@ Public Class RechnungViewModel
 
                 ' Only a warning: the path is stored even when the folder does not exist, and an
                 ' empty path also shows this message.
-                If Directory.Exists(value) = False Then EvrovanWpfMsgBox.ShowOK("Der angebene Pfad existiert nicht. Bitte anlegen oder Pfad korrigieren.")
+                If Directory.Exists(value) = False Then EvrovanWpfMsgBox.ShowSimple("Der angebene Pfad existiert nicht. Bitte anlegen oder Pfad korrigieren.", "", "OK")
 
                 SetAndNotify(_ZweitesPDFZiel, value, Function() ZweitesPDFZiel)
             End If

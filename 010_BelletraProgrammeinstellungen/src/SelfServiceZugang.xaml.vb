@@ -19,7 +19,7 @@ Public Class SelfServiceZugang
     Private Sub btnZugangTesten_Click(sender As Object, e As RoutedEventArgs)
         ' The client gets the current text of the URL, user and password fields and the key of the
         ' register selected in the combo box. A register must be selected before the test is run.
-        Dim KoronaApiClient As New BelleTra.Kasse.Daten.KoronaApiClient(tbx_URL.Text, cboInKassenNr.objItemSelected.Self_Schlüssel, tbx_Benutzer.Text, tbxPasswort.Text)
+        Dim KoronaApiClient As New Quatero.Kasse.Daten.KoronaApiClient(tbx_URL.Text, cboInKassenNr.objItemSelected.Self_Schlüssel, tbx_Benutzer.Text, tbxPasswort.Text)
         'Überprüfen ob der Zugang zur Self-Service Kasse funktioniert
         Dim ZugangErfolgreich As Boolean = KoronaApiClient.TestZugang()
         If ZugangErfolgreich Then

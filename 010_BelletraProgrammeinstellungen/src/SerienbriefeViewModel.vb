@@ -149,7 +149,7 @@ Public Class SerienbriefeViewModel
         End Get
         Set(value As SerienbriefeUIModel)
             If Me._ListSelectedItem Is value Then Return
-            Me.SetAndNotify(Function() Me.ListSelectedItem, Me._ListSelectedItem, value)
+            Me.SetAndNotify(Me._ListSelectedItem, value, Function() Me.ListSelectedItem)
         End Set
     End Property
 
@@ -160,7 +160,7 @@ Public Class SerienbriefeViewModel
         End Get
         Set(value As SerienbriefeUIModelCollection)
             If Me._SerienbriefeList Is value Then Return
-            Me.SetAndNotify(Function() Me.SerienbriefeList, Me._SerienbriefeList, value)
+            Me.SetAndNotify(Me._SerienbriefeList, value, Function() Me.SerienbriefeList)
         End Set
     End Property
 
@@ -216,7 +216,7 @@ Public Class SerienbriefeUIModel
         End Get
         Set(value As String)
             If Me._Bezeichnung Is value Then Return
-            Me.SetAndNotify(Function() Me.Bezeichnung, Me._Bezeichnung, value)
+            Me.SetAndNotify(Me._Bezeichnung, value, Function() Me.Bezeichnung)
         End Set
     End Property
 
@@ -228,7 +228,7 @@ Public Class SerienbriefeUIModel
         End Get
         Set(value As String)
             If Me._WordVorlage Is value Then Return
-            Me.SetAndNotify(Function() Me.WordVorlage, Me._WordVorlage, value)
+            Me.SetAndNotify(Me._WordVorlage, value, Function() Me.WordVorlage)
         End Set
     End Property
 
@@ -240,7 +240,7 @@ Public Class SerienbriefeUIModel
         End Get
         Set(value As Integer)
             If Me._SerienbriefID = value Then Return
-            Me.SetAndNotify(Function() Me.SerienbriefID, Me._SerienbriefID, value)
+            Me.SetAndNotify(Me._SerienbriefID, value, Function() Me.SerienbriefID)
         End Set
     End Property
 

@@ -3,7 +3,7 @@ Imports Quatero.Basis.Forms
 Imports Belletra.Programmeinstellungen.Schnittstellen
 Imports Quatero.Basis
 Imports Quatero.Basis.WPF
-Imports Belletra.Kasse.Daten
+Imports Quatero.Kasse.Daten
 
 Public Class SicherheitView
     Inherits VorgabeViewControl

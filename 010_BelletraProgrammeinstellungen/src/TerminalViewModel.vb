@@ -11,21 +11,21 @@ Public Class TerminalViewModel
     Sub New()
         MyBase.new()
 
-        Me.objKassen = New Kasse.Daten.clsDaten_Kassen
+        Me.objKassen = New Quatero.Kasse.Daten.clsDaten_Kassen
 
         ' Creates an adapter only when clsDaten_Kassen has none, before the first Get_AlleKassen
         ' load.
-        If Me.objKassen.objKassenTableAdapter Is Nothing Then Me.objKassen.objKassenTableAdapter = New Belletra.Kasse.Daten.KassenTableAdapters.KassenTableAdapter
+        If Me.objKassen.objKassenTableAdapter Is Nothing Then Me.objKassen.objKassenTableAdapter = New Quatero.Kasse.Daten.KassenTableAdapters.KassenTableAdapter
 
         Me.objKassen.Get_AlleKassen()
     End Sub
 
-    Private m_objKassen As Kasse.Daten.clsDaten_Kassen
-    Property objKassen As Kasse.Daten.clsDaten_Kassen
+    Private m_objKassen As Quatero.Kasse.Daten.clsDaten_Kassen
+    Property objKassen As Quatero.Kasse.Daten.clsDaten_Kassen
         Get
             Return m_objKassen
         End Get
-        Set(value As Kasse.Daten.clsDaten_Kassen)
+        Set(value As Quatero.Kasse.Daten.clsDaten_Kassen)
             If m_objKassen Is value Then Exit Property
             If m_objKassen Is value Then Exit Property
             SetAndNotify(m_objKassen, value, Function() objKassen)

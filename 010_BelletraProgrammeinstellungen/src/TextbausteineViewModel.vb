@@ -17,8 +17,8 @@ Public Class TextbausteineViewModel
     Inherits ViewModelNotifyPropertyChanged
 
 
-    Private _TexteAdapter As tblTextbausteineTableAdapters.tblTextBausteineTableAdapter
-    Private _TexteTable As tblTextbausteine.tblTextBausteineDataTable
+    Private _TexteAdapter As Belletra.Basis.tblTextbausteineTableAdapters.tblTextBausteineTableAdapter
+    Private _TexteTable As Belletra.Basis.tblTextbausteine.tblTextBausteineDataTable
 
     Public Sub New()
         ' In design mode the adapter, table and list stay Nothing, so no database access happens
@@ -27,10 +27,10 @@ Public Class TextbausteineViewModel
             Return
         End If
 
-        _TexteAdapter = New tblTextbausteineTableAdapters.tblTextBausteineTableAdapter()
+        _TexteAdapter = New Belletra.Basis.tblTextbausteineTableAdapters.tblTextBausteineTableAdapter()
         _TexteTable = _TexteAdapter.GetData()
         Dim texteList As New TextbausteinUIModelCollection
-        For Each row As tblTextbausteine.tblTextBausteineRow In _TexteTable.Rows
+        For Each row As Belletra.Basis.tblTextbausteine.tblTextBausteineRow In _TexteTable.Rows
             Dim rowView As New TextbausteinUIModel With
             {
                 .EvrovanUIModelList = texteList,
@@ -47,7 +47,7 @@ Public Class TextbausteineViewModel
         '--- jetzt neue Daten-Events überschreiben
         AddHandler texteList.ItemAdded, Sub(ByVal newItem As TextbausteinUIModel)
                                             Try
-                                                Dim newRow As tblTextbausteine.tblTextBausteineRow = CType(_TexteTable.NewRow, tblTextbausteine.tblTextBausteineRow)
+                                                Dim newRow As Belletra.Basis.tblTextbausteine.tblTextBausteineRow = CType(_TexteTable.NewRow, tblTextbausteine.tblTextBausteineRow)
 
                                                 ' Nummer is copied as the item holds it. Items
                                                 ' created by CmdAdd leave it at the Integer default
@@ -63,7 +63,7 @@ Public Class TextbausteineViewModel
                                             End Try
                                         End Sub
         AddHandler texteList.ItemDeleted, Sub(ByVal deletedItem As TextbausteinUIModel)
-                                              Dim dt As tblTextbausteine.tblTextBausteineRow
+                                              Dim dt As Belletra.Basis.tblTextbausteine.tblTextBausteineRow
                                               ' If no row has this key, FindByNummer returns
                                               ' Nothing and the deletion is skipped.
                                               dt = _TexteTable.FindByNummer(deletedItem.Nummer)
@@ -82,7 +82,7 @@ Public Class TextbausteineViewModel
                                                   ' such as "Kuerzel", not the property name "Kürzel".
                                                   ' The row is looked up by the "Nummer" key value
                                                   ' passed in, not by itemChanged.Nummer.
-                                                  Dim dtRow As tblTextbausteine.tblTextBausteineRow = _TexteTable.FindByNummer(CInt(keys("Nummer").PropertyValue))
+                                                  Dim dtRow As Belletra.Basis.tblTextbausteine.tblTextBausteineRow = _TexteTable.FindByNummer(CInt(keys("Nummer").PropertyValue))
                                                   dtRow.BeginEdit()
                                                   dtRow(dataField) = value
                                                   dtRow.EndEdit()

@@ -143,7 +143,7 @@ Public Class UmstellungstoolsViewModel
 
         RegistryBool.SaveSetting(Registry.RegistrySection.Vorgabewerte_Benutzer, "HierUmSätzeBerechnen", True)
 
-        EvrovanWpfMsgBox.ShowOK(String.Format("Es wurden {0} Vorgabewerte auf {1} umgestellt.", i.ToString, NeuerServerPfad))
+        EvrovanWpfMsgBox.ShowSimple(String.Format("Es wurden {0} Vorgabewerte auf {1} umgestellt.", i.ToString, NeuerServerPfad), "", "OK")
     End Sub
 
     ''' <summary>

@@ -171,7 +171,7 @@ Public Class WährungViewModel
                                                            If WährungSelectedItem.WKZID = 1 Then
                                                                MsgBox("Die Programm Standard Währung kann nicht gelöscht werden!", MsgBoxStyle.Exclamation, "Quatero Programmeinstellungen - Hinweis")
                                                            Else
-                                                               If EvrovanMsgBox.Show("Soll die Währung '" & UtilString.NZ(WährungSelectedItem.WKZ) & "' wirklich gelöscht werden?", EvrovanMsgBoxStyle.YesNo Or EvrovanMsgBoxStyle.Default_Button2, "Löschen", "Nicht löschen", "ProgEinstellungen", "AdrWährungLöschen", "Währung löschen Frage") = EvrovanMsgBoxResult.Yes Then
+                                                               If EvrovanMsgBox.Show("Soll die Währung '" & UtilString.NZ(WährungSelectedItem.WKZ) & "' wirklich gelöscht werden?", EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.DefaultButtonNo, "Löschen", "Nicht löschen", "ProgEinstellungen", "AdrWährungLöschen", "Währung löschen Frage") = EvrovanMsgBoxResult.EvrovanYes Then
                                                                    ' Logging happens before Remove. Removing the
                                                                    ' selected item can reset WährungSelectedItem
                                                                    ' through the two-way SelectedItem binding, and the

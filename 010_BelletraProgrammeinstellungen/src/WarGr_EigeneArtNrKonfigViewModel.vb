@@ -27,8 +27,8 @@ Public Class WarGr_EigeneArtNrKonfigViewModel
     Private objArtikel_WarGr_EigeneArtNrAdapter As Basis.tblArtikel_WarGr_EigeneArtNrTableAdapters.Artikel_WarGr_EigeneArtNrTableAdapter
 
     Private dtArtikel_WarGr_EigeneArtNrTable As Global.Belletra.Basis.tblArtikel_WarGr_EigeneArtNr.Artikel_WarGr_EigeneArtNrDataTable
-    Private objWarengruppeAdapter As Basis.tblWarengruppenTableAdapters.WarengruppenTableAdapter
-    Private dtWarengruppeTable As Global.Belletra.Basis.tblWarengruppen.WarengruppenDataTable
+    Private objWarengruppeAdapter As LiBraS.Artikel.Datenzugriff.tblWarengruppenTableAdapters.WarengruppenTableAdapter
+    Private dtWarengruppeTable As LiBraS.Artikel.Datenzugriff.tblWarengruppen.WarengruppenDataTable
 
     ''' <summary>
     ''' The number table is read again on every call. Unsaved edits held in the previous DataTable
@@ -147,7 +147,7 @@ Public Class WarGr_EigeneArtNrKonfigViewModel
                                                                                  ' No is the default answer. Only Yes removes the
                                                                                  ' entry.
                                                                                  If EvrovanMsgBox.Show("Soll die Artikelnummer '" & Trim(NZ(ListSelectedValue.AnfangEigeneArtikelNummer)) & "' gelöscht werden?", _
-                                                                                                     EvrovanMsgBoxStyle.PictureInformation Or EvrovanMsgBoxStyle.Default_AntwortenNein _
+                                                                                                     EvrovanMsgBoxStyle.PictureInformation Or EvrovanMsgBoxStyle.DefaultButtonNo _
                                                                                                    Or EvrovanMsgBoxStyle.AntwortLöschen Or EvrovanMsgBoxStyle.AntwortNichtLöschen Or EvrovanMsgBoxStyle.MaterialDesign, _
                                                                                           "Löschen", "Nicht löschen", "ProgEinstellungen", "TextLöschen", "Text löschen Frage") = EvrovanMsgBoxResult.EvrovanYes Then
                                                                                      Dim objDeletedAnwender As ArtikelWarGrEigeneArtNrUIModel = Me.ListSelectedValue

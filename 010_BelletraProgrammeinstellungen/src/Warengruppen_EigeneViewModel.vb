@@ -1,5 +1,5 @@
-Imports Belletra.Basis.tblWarengruppen
-Imports Belletra.Basis.tblWarengruppenTableAdapters
+Imports LiBraS.Artikel.Datenzugriff.tblWarengruppen
+Imports LiBraS.Artikel.Datenzugriff.tblWarengruppenTableAdapters
 Imports Belletra.Programmeinstellungen.Schnittstellen
 Imports Quatero.Basis
 Imports Quatero.Basis.Datenbank
@@ -196,7 +196,7 @@ Public Class Warengruppen_EigeneViewModel    : Inherits ViewModelNotifyPropertyC
         End Get
         Set(value As Warengruppen_EigeneUIModelCollection)
             If _WarengruppenList Is value Then Return
-            SetAndNotify(False, _WarengruppenList, value, Function() WarengruppenList)
+            SetAndNotify(_WarengruppenList, value, Function() WarengruppenList)
         End Set
     End Property
 
@@ -222,7 +222,7 @@ Public Class Warengruppen_EigeneViewModel    : Inherits ViewModelNotifyPropertyC
             End If
 
             If _ListSelectedItem Is value Then Return
-            SetAndNotify(False, _ListSelectedItem, value, Function() ListSelectedItem)
+            SetAndNotify(_ListSelectedItem, value, Function() ListSelectedItem)
         End Set
     End Property
 
@@ -232,7 +232,7 @@ Public Class Warengruppen_EigeneViewModel    : Inherits ViewModelNotifyPropertyC
         End Get
         Set(value As List(Of RundungsschemaListObjekt))
             If _RundungsschemaList Is value Then Return
-            SetAndNotify(False, _RundungsschemaList, value, Function() _RundungsschemaList)
+            SetAndNotify(_RundungsschemaList, value, Function() _RundungsschemaList)
         End Set
     End Property
 
@@ -301,7 +301,7 @@ Public Class Warengruppen_EigeneUIModel    : Inherits EvrovanUIModelBase
         End Get
         Set(value As String)
             If Object.Equals(_Warengruppe, value) Then Return
-            SetAndNotify(False, _Warengruppe, value, Function() Warengruppe)
+            SetAndNotify(_Warengruppe, value, Function() Warengruppe)
 
 
             ' Apostrophes are doubled so that a name containing one stays inside the SQL literal.
@@ -321,7 +321,7 @@ Public Class Warengruppen_EigeneUIModel    : Inherits EvrovanUIModelBase
         End Get
         Set(value As String)
             If Object.Equals(_Bezeichnung, value) Then Return
-            SetAndNotify(False, _Bezeichnung, value, Function() Bezeichnung)
+            SetAndNotify(_Bezeichnung, value, Function() Bezeichnung)
 
         End Set
     End Property
@@ -333,7 +333,7 @@ Public Class Warengruppen_EigeneUIModel    : Inherits EvrovanUIModelBase
         End Get
         Set(value As Double)
             If Object.Equals(_Regalmeter, value) Then Return
-            SetAndNotify(False, _Regalmeter, value, Function() Regalmeter)
+            SetAndNotify(_Regalmeter, value, Function() Regalmeter)
 
         End Set
     End Property
@@ -345,7 +345,7 @@ Public Class Warengruppen_EigeneUIModel    : Inherits EvrovanUIModelBase
         End Get
         Set(value As Boolean)
             If Object.Equals(_Anzahlung, value) Then Return
-            SetAndNotify(False, _Anzahlung, value, Function() Anzahlung)
+            SetAndNotify(_Anzahlung, value, Function() Anzahlung)
 
         End Set
     End Property
@@ -360,7 +360,7 @@ Public Class Warengruppen_EigeneUIModel    : Inherits EvrovanUIModelBase
         End Get
         Set(value As Integer)
             If Object.Equals(_USERundungID, value) Then Return
-            SetAndNotify(False, _USERundungID, value, Function() USERundungID)
+            SetAndNotify(_USERundungID, value, Function() USERundungID)
 
         End Set
     End Property
@@ -372,7 +372,7 @@ Public Class Warengruppen_EigeneUIModel    : Inherits EvrovanUIModelBase
         End Get
         Set(value As Boolean)
             If Object.Equals(_BratavanRegal, value) Then Return
-            SetAndNotify(False, _BratavanRegal, value, Function() BratavanRegal)
+            SetAndNotify(_BratavanRegal, value, Function() BratavanRegal)
 
         End Set
     End Property
@@ -387,7 +387,7 @@ Public Class Warengruppen_EigeneUIModel    : Inherits EvrovanUIModelBase
         End Get
         Set(value As Double)
             If Object.Equals(_AnzahlTitel, value) Then Return
-            SetAndNotify(False, _AnzahlTitel, value, Function() AnzahlTitel)
+            SetAndNotify(_AnzahlTitel, value, Function() AnzahlTitel)
         End Set
     End Property
 

@@ -1,5 +1,5 @@
-Imports Belletra.Basis.tblWarengruppen
-Imports Belletra.Basis.tblWarengruppenTableAdapters
+Imports LiBraS.Artikel.Datenzugriff.tblWarengruppen
+Imports LiBraS.Artikel.Datenzugriff.tblWarengruppenTableAdapters
 Imports Quatero.Basis.WPF
 
 ''' <summary>
@@ -45,7 +45,7 @@ Public Class Warengruppen_EinstellungenViewModel : Inherits ViewModelNotifyPrope
         End Get
         Set(value As Integer)
             If Object.Equals(_WarGrSystemSelectedValue, value) Then Return
-            SetAndNotify(False, _WarGrSystemSelectedValue, value, Function() WarGrSystemSelectedValue)
+            SetAndNotify(_WarGrSystemSelectedValue, value, Function() WarGrSystemSelectedValue)
 
             ' WarGrDefaultVisble depends on this value, so its binding is told to re-read it after
             ' every change.
@@ -69,7 +69,7 @@ Public Class Warengruppen_EinstellungenViewModel : Inherits ViewModelNotifyPrope
         End Get
         Set(value As WarengruppenCollection)
             If _WarengruppenList Is value Then Return
-            SetAndNotify(False, _WarengruppenList, value, Function() WarengruppenList)
+            SetAndNotify(_WarengruppenList, value, Function() WarengruppenList)
         End Set
     End Property
 
@@ -96,7 +96,7 @@ Public Class Warengruppen_EinstellungenViewModel : Inherits ViewModelNotifyPrope
         End Get
         Set(value As Boolean)
             If Object.Equals(_Warengruppen_ZuweisungMitIndex, value) Then Return
-            SetAndNotify(False, _Warengruppen_ZuweisungMitIndex, value, Function() Warengruppen_ZuweisungMitIndex)
+            SetAndNotify(_Warengruppen_ZuweisungMitIndex, value, Function() Warengruppen_ZuweisungMitIndex)
         End Set
     End Property
 

@@ -1,7 +1,7 @@
 Imports Quatero.Basis
 Imports Quatero.Basis.WPF
-Imports Belletra.Kasse.Daten
-Imports Belletra.Kasse.Daten.Vorgabewerte
+Imports Quatero.Kasse.Daten
+Imports Quatero.Kasse.Daten.Vorgabewerte
 
 ''' <summary>
 ''' VAT rates for vouchers. Each setter writes the stored default at once, so there is no separate

@@ -7,8 +7,8 @@ Imports System.Windows
 Imports System.Windows.Controls
 
 Imports Quatero.Basis.WPF
-Imports Belletra.Kasse
-Imports Belletra.Kasse.Daten
+Imports Quatero.Kasse
+Imports Quatero.Kasse.Daten
 
 Partial Public Class cboKassenNr
     Implements INotifyPropertyChanged

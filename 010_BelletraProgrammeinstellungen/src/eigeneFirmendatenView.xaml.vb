@@ -43,25 +43,25 @@ Public Class eigeneFirmendatenView
         With Me
             'Firmenname prüfen
             If UtilString.IsStringLeer(.txtName.Text) Then
-                EvrovanWpfMsgBox.ShowOK("Es wurde kein Firmenname (Bezeichnung 1) eingetragen.")
+                EvrovanWpfMsgBox.ShowSimple("Es wurde kein Firmenname (Bezeichnung 1) eingetragen.", "", "OK")
                 Return
             End If
 
             'Strasse prüfen
             If UtilString.IsStringLeer(.txtStrasse.Text) Then
-                EvrovanWpfMsgBox.ShowOK("Es wurde keine Strasse eingetragen.")
+                EvrovanWpfMsgBox.ShowSimple("Es wurde keine Strasse eingetragen.", "", "OK")
                 Return
             End If
 
             'Ort prüfen
             If UtilString.IsStringLeer(.txtOrt.Text) Then
-                EvrovanWpfMsgBox.ShowOK("Es wurde kein Ort eingetragen.")
+                EvrovanWpfMsgBox.ShowSimple("Es wurde kein Ort eingetragen.", "", "OK")
                 Return
             End If
 
             'PLZ prüfen
             If UtilString.IsStringLeer(.txtPLZ.Text) Then
-                EvrovanWpfMsgBox.ShowOK("Es wurde keine Postleitzahl eingetragen.")
+                EvrovanWpfMsgBox.ShowSimple("Es wurde keine Postleitzahl eingetragen.", "", "OK")
                 Return
             End If
 
@@ -79,11 +79,11 @@ Public Class eigeneFirmendatenView
 
             'Zeichenanzahl prüfen
             If AbsenderLine.Length > 70 Then
-                EvrovanWpfMsgBox.ShowOK(String.Format("Der zusammengesetzte Adresszeile darf maximal 70 Zeichen lang sein.{0}{1}{2}Länge:{3}",
+                EvrovanWpfMsgBox.ShowSimple(String.Format("Der zusammengesetzte Adresszeile darf maximal 70 Zeichen lang sein.{0}{1}{2}Länge:{3}",
                                                       System.Environment.NewLine,
                                                       AbsenderLine,
                                                       System.Environment.NewLine,
-                                                      AbsenderLine.Length.ToString))
+                                                      AbsenderLine.Length.ToString), "", "OK")
                 Return
             End If
 
@@ -109,7 +109,7 @@ Public Class eigeneFirmendatenView
                 objCommand.Parameters.Add("@Absender", SqlDbType.NVarChar, 70).Value = AbsenderLine
                 objCommand.ExecuteNonQuery()
 
-                EvrovanWpfMsgBox.ShowOK("Absenderzeile wurde eingetragen")
+                EvrovanWpfMsgBox.ShowSimple("Absenderzeile wurde eingetragen", "", "OK")
             End If
 
         End With

@@ -97,7 +97,7 @@ Partial Class AdrAnlegen
         Me.VorgabeCheckBox1.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox1.VorgabeKey = "AdrAnlegen_VisibleHyperlinks"
         Me.VorgabeCheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Bool
+        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'VorgabeCheckBox2
         '
@@ -111,7 +111,7 @@ Partial Class AdrAnlegen
         Me.VorgabeCheckBox2.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox2.VorgabeKey = "AdrAnlegen_VisibleInteressen"
         Me.VorgabeCheckBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Bool
+        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label9
         '
@@ -143,7 +143,7 @@ Partial Class AdrAnlegen
         Me.CheckBox2.VorgabeInfoText = Nothing
         Me.CheckBox2.VorgabeKey = "AdrAnlegen_VisibleNotizen"
         Me.CheckBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.CheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Bool
+        Me.CheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'CheckBox1
         '
@@ -157,7 +157,7 @@ Partial Class AdrAnlegen
         Me.CheckBox1.VorgabeInfoText = Nothing
         Me.CheckBox1.VorgabeKey = "AdrAnlegen_VisibleKontakt"
         Me.CheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.CheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Bool
+        Me.CheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label4
         '
@@ -180,7 +180,7 @@ Partial Class AdrAnlegen
         Me.chkMehfachStart.VorgabeInfoText = ""
         Me.chkMehfachStart.VorgabeKey = "AdrAnlegen_VisibleKontoVorgaben"
         Me.chkMehfachStart.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Basis
-        Me.chkMehfachStart.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Bool
+        Me.chkMehfachStart.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'AdrAnlegen
         '

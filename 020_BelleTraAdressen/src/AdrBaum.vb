@@ -116,7 +116,7 @@ Public Class AdrBaum
             AdressAnzeigeSpeicher.SuchbegirffSpeichern(SuchBegriff, m_Gruppe)
             If Not adrList Is Nothing AndAlso adrList.Count > 0 Then
                 Dim adrBaumAnzeigePushNotification As Boolean = RegistryBool.GetSetting(RegistrySection.Allgemein, "Adr_Meldung_Anzeigen", False)
-                If Not UtilString.IsStringLeer(adrList.ElementAt(0).Meldung) Then
+                If Not Datentypen.UtilString.IsStringLeer(adrList.ElementAt(0).Meldung) Then
                     clsPushNotification.showPushInfo($"Meldung bei Kunde:{vbNewLine}{vbNewLine}{adrList.ElementAt(0).Meldung}", 10)
                 End If
                 Dim defaultSelOption As BelleTra.Adressen.Allgemein.AdrInput_SelEinAusBlenden.SelPanelOption = BelleTra.Adressen.Allgemein.AdrInput_SelEinAusBlenden.SelPanelOption.SchnellSuche
@@ -130,7 +130,7 @@ Public Class AdrBaum
                     AdrLetzteAufrufe = New PopUpLetzteAufrufe(RegistrySection.AdressenPersonal, AdrBaum.LAST_PERSONAL_KEY)
                 End If
                 ' Only the first hit is recorded in the recent-addresses list.
-                AdrLetzteAufrufe.AddElement(UtilString.NZ(adrList.ElementAt(0).Nummer))
+                AdrLetzteAufrufe.AddElement(Datentypen.UtilString.NZ(adrList.ElementAt(0).Nummer))
             End If
             BaumAufbauenStarten(adrList)
             m_AdrMain.Cursor = Cursors.Default
@@ -150,7 +150,7 @@ Public Class AdrBaum
             m_Gruppe = adr.Gruppe
             adrNode.Nachlesen()
             Dim adrBaumAnzeigePushNotification As Boolean = RegistryBool.GetSetting(RegistrySection.Allgemein, "Adr_Meldung_Anzeigen", False)
-            If adrBaumAnzeigePushNotification AndAlso Not UtilString.IsStringLeer(adrNode.Meldung) Then
+            If adrBaumAnzeigePushNotification AndAlso Not Datentypen.UtilString.IsStringLeer(adrNode.Meldung) Then
                 clsPushNotification.showPushInfo($"Meldung bei Kunde:{vbNewLine}{vbNewLine}{adrNode.Meldung}", 10)
             End If
 
@@ -171,7 +171,7 @@ Public Class AdrBaum
             End If
             ' This uses the first entry of the input collection, even if that entry was left out
             ' of the tree above.
-            AdrLetzteAufrufe.AddElement(UtilString.NZ(adrs.ElementAt(0).Nummer))
+            AdrLetzteAufrufe.AddElement(Datentypen.UtilString.NZ(adrs.ElementAt(0).Nummer))
         End If
         BaumAufbauenStarten(adrList)
         m_AdrMain.Cursor = Cursors.Default
@@ -203,14 +203,14 @@ Public Class AdrBaum
             GenerateBaumAnlegen(Adr.Nummer)
             If GlobalVar.FenraRaBuchhandlungModusAktiv Then
                 If Nummernkreise.MinAnzahlVerfügbareAlphaKundenNrErreicht Then
-                    MAText = VorgabeStr.GetVorgabewert("Alpha_MailEmpf_AdrNrPool", "", True)
+                    MAText = VorgabeStr.GetVorgabewert("Alpha_MailEmpf_AdrNrPool", "")
                     Logging.Anlegen("Hinweis AdrNr Pool leert sich", LibrasModul.Adressen)
                     ' The No result belongs to the second button, "eMail an Zentrale".
                     If EvrovanMsgBox.Show("Es befinden sich noch " & Nummernkreise.AnzahlVerfügbareAlphaKundenNr & " Kundennummern im Adressnummernpool!", EvrovanMsgBoxStyle.ButtonYesNo, "Ok", "eMail an Zentrale", "Adressnummernpool") = EvrovanMsgBoxResult.EvrovanNo Then
                         ' Sends through the built-in SMTP client only when both SMTP flags are on.
                         ' Otherwise a mailto link is opened with the shell's default mail program.
                         If GlobalVar.SMTPCLIENT_Aktiv AndAlso GlobalVar.SMTPCLIENT_LOCAL_SchnittstelleAktiv Then
-                            Dim Text As String = VorgabeStr.GetVorgabewert("Alpha_MailText_AdrNrPool", "Wir brauchen neue Adressnummern.", True)
+                            Dim Text As String = VorgabeStr.GetVorgabewert("Alpha_MailText_AdrNrPool", "Wir brauchen neue Adressnummern.")
                             SMTPClient.sendMailEdit(MAText, "", Text, "", "", Nothing, True, True)
                         Else
                             Process.Start(String.Format("mailto:{0}", MAText))
@@ -369,7 +369,7 @@ Public Class AdrBaum
             Else
                 ' Example: Nummer 1042, SuchName "Meier", Ort "Bonn" gives "1042 Meier Bonn". An
                 ' empty Ort gives "1042 Meier".
-                AdrInfo = adr.Nummer & " " & adr.SuchName & IIf(UtilString.IsStringLeer(adr.Ort), "", " " & adr.Ort)
+                AdrInfo = adr.Nummer & " " & adr.SuchName & IIf(Datentypen.UtilString.IsStringLeer(adr.Ort), "", " " & adr.Ort)
             End If
 
             m_Baum.Invoke(New TreeViewAddNode(AddressOf AddNodeToBaum), {CStr(adr.Nummer), AdrInfo, ImageKey, ImageKey, New AdrBaumTag(adr.Nummer, m_Gruppe, ImageKey)})
@@ -493,7 +493,7 @@ Public Class AdrBaum
             End If
             ' The looked-up value is converted to Boolean, so the default "0" counts as off. The
             ' lookup runs once for every address in the list.
-            If UtilString.NZ(AdrConnect.SqlConnector.DLookUp("Wert", "Vorgaben", "Feldname = 'FILIALMOD_EinServer'"), "0") = True Or Debugger.IsAttached Then
+            If Datentypen.UtilString.NZ(AdrConnect.SqlConnector.DLookUp("Wert", "Vorgaben", "Feldname = 'FILIALMOD_EinServer'"), "0") = True Or Debugger.IsAttached Then
                 ' These nodes are built on the worker thread while they are still detached from
                 ' any TreeView. Only attaching them, through Invoke, has to happen on the UI
                 ' thread. The three child nodes have no Tag, so SetAdresseInStatus never touches
@@ -1366,7 +1366,7 @@ Public Class AdrBaum
         Dim nodeParts As String() = NodeName.Split("_")
         If nodeParts.Count > 1 Then
             NodeInformation.Nummer = UtilInt.NZ(nodeParts(0))
-            NodeInformation.NodeName = UtilString.NZ(nodeParts(1))
+            NodeInformation.NodeName = Datentypen.UtilString.NZ(nodeParts(1))
         ElseIf IsNumeric(NodeName) Then
             NodeInformation.Nummer = UtilInt.NZ(NodeName)
         End If
@@ -1435,7 +1435,7 @@ Public Class AdrBaum
     Public Sub Löschen()
         If m_SelAdresse Is Nothing Then Exit Sub
 
-        If EvrovanMsgBox.Show("Adresse " & m_SelAdresse.Nummer & " wirklich löschen?", EvrovanMsgBoxStyle.DefButton2OK _
+        If EvrovanMsgBox.Show("Adresse " & m_SelAdresse.Nummer & " wirklich löschen?", EvrovanMsgBoxStyle.DefaultButtonNo _
                             Or EvrovanMsgBoxStyle.PictureExclamation Or EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Nicht löschen", "Adressen", "AdrLöschen", "Bestätigung") = EvrovanMsgBoxResult.EvrovanYes Then
             If m_SelAdresse.Löschen() = True Then
                 LetzteSuchAuswahlAnzeigen()
@@ -1583,13 +1583,13 @@ Public Class AdrBaum
                     If GlobalVar.DotNetAKtiv_Rechnung Then
                         Dim tmp As New Belletra.Faktura.Access.InteropStart
                         tmp.init(Registry.RegistryStr.RegistryFirma)
-                        Dim oRegieauftrag As New Allgemein.Adresse(m_SelAdresse.Nummer, m_SelAdresse.Gruppe, EingrenzungSuche.NurNachNummer)
+                        Dim oRegieauftrag As New Allgemein.Adresse(m_SelAdresse.Nummer, m_SelAdresse.Gruppe, EingrenzungSuche.Keine)
                         oRegieauftrag.Nachlesen()
                         tmp.OpenFakturaAnlegenFromForms(oRegieauftrag)
                     Else
                         If AdrConnect.isAccessAktiv Then
                             App.AccessApplication.Run("ActivateAccess")
-                            App.AccessApplication.Run("KleinteileAnlegen", UtilString.NZ(m_SelAdresse.Gruppe), UtilString.NZ(m_SelAdresse.Nummer))
+                            App.AccessApplication.Run("KleinteileAnlegen", Datentypen.UtilString.NZ(m_SelAdresse.Gruppe), Datentypen.UtilString.NZ(m_SelAdresse.Nummer))
                         End If
                     End If
 
@@ -1628,7 +1628,7 @@ Public Class AdrBaum
         If Not m_SelAdresse Is Nothing Then
             Dim TargetAdr As Allgemein.Adresse
 
-            TargetAdr = Allgemein.Adresse.Suchen(m_Gruppe)
+            TargetAdr = Adresse.Suchen(m_Gruppe)
             If Not TargetAdr Is Nothing Then
                 If TargetAdr.Nummer = m_SelAdresse.Nummer And TargetAdr.Gruppe = m_SelAdresse.Gruppe Then
                     EvrovanMsgBox.Show("Quelladresse und Zieladresse sind identisch, zusammeführen nicht möglich.", EvrovanMsgBoxStyle.ButtonOKOnly Or EvrovanMsgBoxStyle.PictureCritical)

@@ -103,7 +103,7 @@ Public Class AdrConnect
                 ' is ignored as well.
                 If filter.ErweitertFilter.SortierenFirstSortCrit.SortiertNach <> String.Empty Then
                     'Sortieren über mehere Kriterien
-                    If filter.ErweitertFilter.SortierenFirstSortCrit.SortierRichtung = AdrEingrenzFilterSortierung.SortierRichtungOption.Ascending Then
+                    If filter.ErweitertFilter.SortierenFirstSortCrit.SortierRichtung = AdrEingrenzFilterSortierung.SortierRichtungOption.Aufsteigend Then
                         ' Doubling "]" keeps a column name from closing the bracketed
                         ' identifier early. For example, a]b becomes [a]]b].
                         command.CommandText &= " ORDER BY [" & filter.ErweitertFilter.SortierenFirstSortCrit.SortiertNach.Replace("]", "]]") & "] ASC"
@@ -113,7 +113,7 @@ Public Class AdrConnect
                     'Zweit Sortierung
                     If filter.ErweitertFilter.SortierenSecondSortCrit IsNot Nothing Then
                         If filter.ErweitertFilter.SortierenSecondSortCrit.SortiertNach <> String.Empty Then
-                            If filter.ErweitertFilter.SortierenSecondSortCrit.SortierRichtung = AdrEingrenzFilterSortierung.SortierRichtungOption.Ascending Then
+                            If filter.ErweitertFilter.SortierenSecondSortCrit.SortierRichtung = AdrEingrenzFilterSortierung.SortierRichtungOption.Aufsteigend Then
                                 ' The second criterion starts with a comma, so it is only
                                 ' added when the first one has already written ORDER BY.
                                 command.CommandText &= ", [" & filter.ErweitertFilter.SortierenSecondSortCrit.SortiertNach.Replace("]", "]]") & "] ASC"
@@ -520,8 +520,8 @@ Public Class AdrConnect
 
     End Sub
 
-    Private Delegate Sub Adr_ShowAdresseDelegate(ByVal frmAdrMain As AdrMain, ByVal AdrNummer As Integer, ByVal AdrGruppe As Byte, ByVal Sektion As AdrConnect.AdrBaum.AdressDetail)
-    Public Shared Sub ShowAdresse(ByVal AdrNummer As Integer, ByVal AdrGruppe As Byte, Optional ByVal Sektion As AdrConnect.AdrBaum.AdressDetail = Adressen.AdrConnect.AdrBaum.AdressDetail.NichtDefiniert)
+    Private Delegate Sub Adr_ShowAdresseDelegate(ByVal frmAdrMain As AdrMain, ByVal AdrNummer As Integer, ByVal AdrGruppe As Byte, ByVal Sektion As AdrBaum.AdressDetail)
+    Public Shared Sub ShowAdresse(ByVal AdrNummer As Integer, ByVal AdrGruppe As Byte, Optional ByVal Sektion As AdrBaum.AdressDetail = AdrBaum.AdressDetail.NichtDefiniert)
         Dim frmAdrMain As AdrMain
         ' Here AdrGruppe is the Byte parameter: 1 opens customers, 3 suppliers, and any other
         ' value personnel.
@@ -539,13 +539,13 @@ Public Class AdrConnect
         frmManager.RunInFormThread(New Adr_ShowAdresseDelegate(AddressOf ShowAdresseOnAdr_MessageLoop), frmAdrMain, AdrNummer, AdrGruppe, Sektion)
     End Sub
 
-    Private Shared Sub ShowAdresseOnAdr_MessageLoop(ByVal frmAdrMain As AdrMain, ByVal AdrNummer As Integer, ByVal AdrGruppe As Byte, ByVal Sektion As AdrConnect.AdrBaum.AdressDetail)
+    Private Shared Sub ShowAdresseOnAdr_MessageLoop(ByVal frmAdrMain As AdrMain, ByVal AdrNummer As Integer, ByVal AdrGruppe As Byte, ByVal Sektion As AdrBaum.AdressDetail)
         'Adresse anzeigen
         frmAdrMain.ShowAdresse(New Adresse(AdrNummer, AdrGruppe))
 
         ' With NichtDefiniert only the address is shown. A failure while opening the section
         ' is swallowed, and the address stays on screen.
-        If Sektion <> Adressen.AdrConnect.AdrBaum.AdressDetail.NichtDefiniert Then
+        If Sektion <> AdrBaum.AdressDetail.NichtDefiniert Then
             Try
                 frmAdrMain.AdrBaum.ShowDetailForm(AdrNummer, Sektion, Nothing)
             Catch ex As Exception

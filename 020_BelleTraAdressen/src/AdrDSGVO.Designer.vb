@@ -177,7 +177,7 @@ Partial Class AdrDSGVO
         Me.grdKunden.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn8)
         Me.grdKunden.EvrovanDGVEditColumns = Nothing
         Me.grdKunden.EvrovanDGVRegistryKey = "ADR_Details_Kasse_PosDaten1"
-        Me.grdKunden.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.LastCellAnyMerkeAlleStandard
+        Me.grdKunden.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         '
         'clmNummer
         '

@@ -21,7 +21,7 @@ Public Class AdrDSGVO
     ''' With AlleKundenDaten, contact, bank and tax fields are added; Mitgliedsnummer appears only
     ''' when it is not empty.
     ''' </summary>
-    Private Sub adrAnzeige(ByVal adrs As Allgemein.Adresse, ByVal tbx As Quatero.Controls.EvrovanTextBox, Optional ByVal AlleKundenDaten As Boolean = False)
+    Private Sub adrAnzeige(ByVal adrs As Adresse, ByVal tbx As Quatero.Controls.EvrovanTextBox, Optional ByVal AlleKundenDaten As Boolean = False)
         Dim text As String = ""
 
         text = "Nummer: " + adrs.Nummer.ToString + vbNewLine
@@ -88,7 +88,7 @@ Public Class AdrDSGVO
         DatenInfoKummuliert(tbxDatenInfo_Loeschen)
 
     End Sub
-    Private Sub Infos_Loeschen_Anzeigen(ByVal adrs As Allgemein.Adresse)
+    Private Sub Infos_Loeschen_Anzeigen(ByVal adrs As Adresse)
         adrAnzeige(adrs, tbxKundeDaten)
         DatenInfoKummuliert(tbxDatenInfo_Loeschen)
     End Sub
@@ -96,8 +96,8 @@ Public Class AdrDSGVO
         loeschen_Nummer = 0
         loeschen_Gruppe = 0
         Me.Cursor = Cursors.WaitCursor
-        BeimAnlegenNeueMainform = True
-        Dim adr As Adresse = Adresse.Suchen(AdrGruppe.adrGruppeKunde)
+        AdrConnect.BeimAnlegenNeueMainform = True
+        Dim adr As Adresse = Adresse.Suchen(AdrGruppe.Kunde)
         Me.Cursor = Cursors.Default
         If adr IsNot Nothing Then
             loeschen_Nummer = adr.Nummer
@@ -287,7 +287,7 @@ Public Class AdrDSGVO
         ' Only an address passed to New fills both tabs; the same number and group were stored for
         ' both.
         If loeschen_Nummer > 0 Then
-            Dim adr As New Adresse(loeschen_Nummer, CType(loeschen_Gruppe, AdrGruppe), EingrenzungSuche.adrKeine)
+            Dim adr As New Adresse(loeschen_Nummer, CType(loeschen_Gruppe, AdrGruppe), EingrenzungSuche.Keine)
             adr.Nachlesen()
             Infos_Loeschen_Anzeigen(adr)
             Infos_Daten_Anzeigen(adr)
@@ -612,7 +612,7 @@ Public Class AdrDSGVO
     ''' same file. The content is taken from the two text boxes as displayed, not queried again.
     ''' </summary>
     Private Sub DatenDesKundenSchreiben()
-        Dim AnwPfad As String = ProgPfad.AnwendungsPfad
+        Dim AnwPfad As String = App.ProgPfad.AnwendungsPfad
         Dim empfFile As String = AnwPfad + "\AdressDatenDSGVO_" + DatenInfo_Nummer.ToString + ".csv"
         If FileIO.FileSystem.FileExists(empfFile) Then
             FileIO.FileSystem.DeleteFile(empfFile)
@@ -664,7 +664,7 @@ Public Class AdrDSGVO
             End If
 
         End If
-        Dim AnwPfad As String = ProgPfad.DatenPfad
+        Dim AnwPfad As String = App.ProgPfad.DatenPfad
         Dim empfFile As String = AnwPfad + "\AdressDatenDSGVO_Protokoll.txt"
         Dim sw As System.IO.StreamWriter = Nothing
 
@@ -693,7 +693,7 @@ Public Class AdrDSGVO
     End Sub
 
 
-    Private Sub Infos_Daten_Anzeigen(ByVal adrs As Allgemein.Adresse)
+    Private Sub Infos_Daten_Anzeigen(ByVal adrs As Adresse)
         adrAnzeige(adrs, tbxKundeDaten_Infos, True)
         VorgängeAnzeigen()
     End Sub
@@ -702,8 +702,8 @@ Public Class AdrDSGVO
         DatenInfo_Nummer = 0
         DatenInfo_Gruppe = 0
         Me.Cursor = Cursors.WaitCursor
-        BeimAnlegenNeueMainform = True
-        Dim adr As Adresse = Adresse.Suchen(AdrGruppe.adrGruppeKunde)
+        AdrConnect.BeimAnlegenNeueMainform = True
+        Dim adr As Adresse = Adresse.Suchen(AdrGruppe.Kunde)
         Me.Cursor = Cursors.Default
         If adr IsNot Nothing Then
             DatenInfo_Nummer = adr.Nummer

@@ -153,7 +153,7 @@ Partial Class AdrDetailsBonitaetsgruppen
         Me.grdBonitaetsAmpel.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
         Me.grdBonitaetsAmpel.EvrovanDGVEditColumns = Nothing
         Me.grdBonitaetsAmpel.EvrovanDGVRegistryKey = "AdrDetailsHyperlinks_grdHyperlinks"
-        Me.grdBonitaetsAmpel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.BelletraDGVSaveColumnWidth
+        Me.grdBonitaetsAmpel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidth
         Me.grdBonitaetsAmpel.EvrovanDGVShowColumnsMenue = False
         Me.grdBonitaetsAmpel.EvrovanEnableSystemContextMenu = False
         '
@@ -227,7 +227,7 @@ Partial Class AdrDetailsBonitaetsgruppen
         Me.btnSpeichern.Belletra_BorderRadius = 0
         Me.btnSpeichern.Belletra_BorderSize = 1
         Me.btnSpeichern.Belletra_UseCustomFlatDesign = False
-        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel_24
+        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnSpeichern.EvrovanClickOnEnter = False
         Me.btnSpeichern.EvrovanImageKey = "Speichern"
         '
@@ -255,7 +255,7 @@ Partial Class AdrDetailsBonitaetsgruppen
         Me.BelletraButton1.Belletra_BorderRadius = 0
         Me.BelletraButton1.Belletra_BorderSize = 1
         Me.BelletraButton1.Belletra_UseCustomFlatDesign = False
-        Me.BelletraButton1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel_24
+        Me.BelletraButton1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.BelletraButton1.EvrovanClickOnEnter = False
         Me.BelletraButton1.EvrovanImageKey = "Abbrechen"
         '

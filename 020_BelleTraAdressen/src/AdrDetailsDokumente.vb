@@ -55,7 +55,7 @@ Public Class AdrDetailsDokumente
 
         ' Column settings are kept under a separate registry key for Büro records. All other
         ' groups, and a missing record, share "PersonalDokumente".
-        If m_Adresse IsNot Nothing AndAlso m_Adresse.Gruppe = AdrGruppe.Büro Then
+        If m_Adresse IsNot Nothing AndAlso m_Adresse.Gruppe = AdrGruppe.Kunde Then
             lvFiles.EvrovanRegistryKey = "AdrDokumente"
         Else
             lvFiles.EvrovanRegistryKey = "PersonalDokumente"

@@ -227,7 +227,7 @@ Partial Class AdrDetailsEmailAdressen
         Me.grdEmailAdressen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
         Me.grdEmailAdressen.EvrovanDGVEditColumns = Nothing
         Me.grdEmailAdressen.EvrovanDGVRegistryKey = "AdrDetailsHyperlinks_grdHyperlinks"
-        Me.grdEmailAdressen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NotSorted
+        Me.grdEmailAdressen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidth
         Me.grdEmailAdressen.EvrovanDGVShowColumnsMenue = False
         Me.grdEmailAdressen.EvrovanEnableSystemContextMenu = False
         '

@@ -89,7 +89,7 @@ Public Class AdrDetailsEmailAdressen
             m_SqlRe = m_MainForm.AdrSqlReEmailAdressen
         Else
             ' SqlDatatable muss neu erstellt werden.
-            m_SqlRe = SqlConnector.GetDataEdit("SELECT * FROM Adressen_Email " _
+            m_SqlRe = AdrConnect.SqlConnector.GetDataEdit("SELECT * FROM Adressen_Email " _
             & " WHERE AdrGruppe=" & m_Adresse.Gruppe _
             & " And AdrNummer=" & m_Adresse.Nummer _
             & " ORDER BY ID")

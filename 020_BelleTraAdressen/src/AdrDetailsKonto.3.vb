@@ -21,7 +21,7 @@ Partial Public Class AdrDetailsKonto
                 ' one is the current address, no warning appears.
                 Dim FibuKontonummerExistentNummer As Integer = UtilInt.NZ(Quatero.Basis.Datenbank.SQLConnect.DLookUp("Nummer", "Adressen", "FibuKontonummer='" & Me.txtFiBuKonto.Text.Replace("'", "''") & "'"), 0)
                 If FibuKontonummerExistentNummer <> Me.m_Adresse.Nummer Then
-                    If Quatero.Basis.Forms.EvrovanMsgBox.Show("Achtung, diese FibuKontonummer ist bereits beim Kunden " & FibuKontonummerExistentNummer.ToString & " vergeben. Soll Sie Trozdem verwendet werden.", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Trozdem Verwenden", "Abbrechen") = Forms.EvrovanMsgBoxResult.EvrovanNo Then
+                    If Quatero.Basis.Forms.EvrovanMsgBox.Show("Achtung, diese FibuKontonummer ist bereits beim Kunden " & FibuKontonummerExistentNummer.ToString & " vergeben. Soll Sie Trozdem verwendet werden.", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Trozdem Verwenden", "Abbrechen") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanNo Then
                         ' Declining clears the field, so the duplicate number is not kept.
                         Me.txtFiBuKonto.Text = ""
                     End If
@@ -45,7 +45,7 @@ Partial Public Class AdrDetailsKonto
             ' Empty or non-numeric text throws here and lands in the catch.
             Me.txtRegieRabatt_Binding.Text = Me.txtRegieRabatt.Text.Replace("%", "").Trim / 100
         Catch ex As Exception
-            Forms.EvrovanMsgBox.Show("Ungültige Eingabe, Text wird auf 0 gesetzt")
+            Quatero.Basis.Forms.EvrovanMsgBox.Show("Ungültige Eingabe, Text wird auf 0 gesetzt")
             Me.txtRegieRabatt.Text = "0"
             Me.txtRegieRabatt_Binding.Text = Me.txtRegieRabatt.Text.Replace("%", "").Trim / 100
 
@@ -59,7 +59,7 @@ Partial Public Class AdrDetailsKonto
         Try
             Me.txtSkontoSatz_Regie_Binding.Text = Me.txtSkontoSatz_Regie.Text.Replace("%", "").Trim / 100
         Catch ex As Exception
-            Forms.EvrovanMsgBox.Show("Ungültige Eingabe, Text wird auf 0 gesetzt")
+            Quatero.Basis.Forms.EvrovanMsgBox.Show("Ungültige Eingabe, Text wird auf 0 gesetzt")
             Me.txtSkontoSatz_Regie.Text = "0"
             Me.txtSkontoSatz_Regie_Binding.Text = Me.txtSkontoSatz_Regie.Text.Replace("%", "").Trim / 100
         End Try
@@ -126,7 +126,7 @@ Partial Public Class AdrDetailsKonto
     Private Sub txt_LeitwegID_Leave(sender As Object, e As EventArgs) Handles txt_LeitwegID.Leave
         ' Empty input is allowed and skips the check. Invalid input is cleared after the message.
         If Me.txt_LeitwegID.Text <> "" Then
-            Dim result = UtilString.CheckLeitWegID(Me.txt_LeitwegID.Text, False)
+            Dim result = Belletra.Export.UtilString.CheckLeitWegID(Me.txt_LeitwegID.Text, False)
             If result.ok = False Then
                 MsgBox("Die LeitwegID ist nicht korrekt." & vbCrLf & vbCrLf & "Erkannter Grund:" & vbCrLf & result.Message)
                 Me.txt_LeitwegID.Text = ""
@@ -136,7 +136,7 @@ Partial Public Class AdrDetailsKonto
 
     Private Sub txt_EndpointID_Leave(sender As Object, e As EventArgs) Handles txt_EndpointID.Leave
         If Me.txt_EndpointID.Text <> "" Then
-            Dim result = UtilString.CheckEndpointID(Me.txt_EndpointID.Text, False)
+            Dim result = Belletra.Export.UtilString.CheckEndpointID(Me.txt_EndpointID.Text, False)
             If result.ok = False Then
                 MsgBox("Die EndpointID ist nicht korrekt." & vbCrLf & vbCrLf & "Erkannter Grund:" & vbCrLf & result.Message)
                 Me.txt_EndpointID.Text = ""
@@ -155,9 +155,9 @@ Partial Public Class AdrDetailsKonto
         ' m_DatenGeladen is True, so setting the value programmatically while it is False stays
         ' quiet.
         If Me.cmbBonArt.SelectedIndex = 1 AndAlso UtilString.IsStringLeer(Me.m_Adresse.eMail) AndAlso m_DatenGeladen Then
-            Forms.EvrovanMsgBox.Show("Achtung: Email-Adresse fehlt. Bitte vergessen sie nicht dem Kunden eine Email-Adresse zu hinterlegen", Forms.EvrovanMsgBoxStyle.ButtonOKOnly, "Email-Adresse fehlt")
+            Quatero.Basis.Forms.EvrovanMsgBox.Show("Achtung: Email-Adresse fehlt. Bitte vergessen sie nicht dem Kunden eine Email-Adresse zu hinterlegen", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly, "Email-Adresse fehlt")
         ElseIf Me.cmbBonArt.SelectedIndex = 2 AndAlso Not Variables.GlobalVar.SMS_Modul_Aktiv AndAlso m_DatenGeladen Then
-            Forms.EvrovanMsgBox.Show("Achtung: SMS-Modul ist nicht aktiv. Eingabe wird rückgängig gemacht.", Forms.EvrovanMsgBoxStyle.ButtonOKOnly, "SMS Modul nicht aktiv")
+            Quatero.Basis.Forms.EvrovanMsgBox.Show("Achtung: SMS-Modul ist nicht aktiv. Eingabe wird rückgängig gemacht.", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly, "SMS Modul nicht aktiv")
             ' The reset raises this event again, but index 0 matches neither branch.
             Me.cmbBonArt.SelectedIndex = 0
         End If
@@ -165,7 +165,7 @@ Partial Public Class AdrDetailsKonto
 
     Private Sub chkBeiRechnungImmerPdfErstellen_CheckedChanged(sender As Object, e As EventArgs) Handles chkBeiRechnungImmerPdfErstellen.CheckedChanged
         If Not chkBeiRechnungImmerPdfErstellen.Checked Then
-            Forms.EvrovanMsgBox.Show("PDF werden seit Juli 2021 immer mit erstellt. Das Deaktivieren ist nicht möglich.", Forms.EvrovanMsgBoxStyle.PictureInformation)
+            Quatero.Basis.Forms.EvrovanMsgBox.Show("PDF werden seit Juli 2021 immer mit erstellt. Das Deaktivieren ist nicht möglich.", Quatero.Basis.Forms.EvrovanMsgBoxStyle.PictureInformation)
             ' Re-checking raises CheckedChanged again, but the box is then checked, so the message
             ' is not repeated.
             chkBeiRechnungImmerPdfErstellen.Checked = True

@@ -285,7 +285,7 @@ Partial Class AdrDetailsKundenkartenPunkteEinloesen
         Me.cmd_PunkteBuchen.Belletra_BorderRadius = 0
         Me.cmd_PunkteBuchen.Belletra_BorderSize = 1
         Me.cmd_PunkteBuchen.Belletra_UseCustomFlatDesign = False
-        Me.cmd_PunkteBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SmallResize
+        Me.cmd_PunkteBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmd_PunkteBuchen.EvrovanClickOnEnter = False
         Me.cmd_PunkteBuchen.EvrovanImageKey = ""
         '

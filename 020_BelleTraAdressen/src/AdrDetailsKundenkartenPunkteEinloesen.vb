@@ -89,7 +89,7 @@ Public Class AdrDetailsKundenkartenPunkteEinloesen
 
                     ' Prüfen, ob überhaupt nutzbares Guthaben vorhanden ist
                     If Punkte < PunkteNeu Then
-                        EvrovanMsgBox.Show("Sie können nicht mehr Punkte einlösen, als dem Kunden aktuell gutgeschrieben sind. Aktion wird abgebrochen.", EvrovanMsgBoxStyle.DefaultWahl + EvrovanMsgBoxStyle.ButtonOKOnly)
+                        EvrovanMsgBox.Show("Sie können nicht mehr Punkte einlösen, als dem Kunden aktuell gutgeschrieben sind. Aktion wird abgebrochen.", EvrovanMsgBoxStyle.DefaultButtonYes + EvrovanMsgBoxStyle.ButtonOKOnly)
                         Exit Sub
                     End If
 

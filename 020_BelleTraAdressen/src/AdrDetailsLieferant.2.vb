@@ -162,7 +162,7 @@ Partial Public Class AdrDetailsLieferant
         ' whole UNION, so that row is sorted in with the search names.
         ' AuslieferungZentralregulierer addresses appear here and in the Zusammenschluss list.
         cmbAuslieferung.DataSource = AdrConnect.SqlConnector.GetData("SELECT  0 as Nummer, '<undefiniert>' as Suchname UNION SELECT Nummer, Suchname FROM Adressen WHERE Gruppe=3 AND (TypID=" &
-                                                    eAdressType.Auslieferung & " OR TypID=" & eAdressType.AuslieferungZentralregulierer & ") ORDER BY Suchname", False)
+                                                    LieferantTyp.Auslieferung & " OR TypID=" & LieferantTyp.AuslieferungUndZusammenschluss & ") ORDER BY Suchname", False)
         cmbAuslieferung.DataBindings.Add("SelectedValue", m_MainForm.bsAdr, "AuslieferungID")
 
 
@@ -173,7 +173,7 @@ Partial Public Class AdrDetailsLieferant
         cmbZusammenschluss.ValueMember = "Nummer"
         cmbZusammenschluss.DisplayMember = "Suchname"
         cmbZusammenschluss.DataSource = AdrConnect.SqlConnector.GetData("SELECT 0 as Nummer, '<undefiniert>' as Suchname UNION SELECT Nummer, Suchname FROM Adressen WHERE Gruppe=3 AND (TypID=" &
-                                                    eAdressType.Zusammenschluss & " OR TypID=" & eAdressType.AuslieferungZentralregulierer & ") ORDER BY Suchname", False)
+                                                    LieferantTyp.Verlagszusammenschluss & " OR TypID=" & LieferantTyp.AuslieferungUndZusammenschluss & ") ORDER BY Suchname", False)
         cmbZusammenschluss.DataBindings.Add("SelectedValue", m_MainForm.bsAdr, "ZusammenSchlussID")
 
 

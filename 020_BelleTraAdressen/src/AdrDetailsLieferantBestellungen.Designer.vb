@@ -127,7 +127,7 @@ Partial Class AdrDetailsLieferantBestellungen
         Me.splitRechnungen.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.splitRechnungen.EvrovanSCPanel2MinSize = 25
         Me.splitRechnungen.EvrovanSCSplitterRegistryKey = "ADR_Details_RG_Splitter1"
-        Me.splitRechnungen.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.Registry
+        Me.splitRechnungen.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.splitRechnungen.EvrovanSplitterLineEnabled = True
         '
         'btnEnabledStatus
@@ -185,7 +185,7 @@ Partial Class AdrDetailsLieferantBestellungen
         Me.grdBestellungen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn9)
         Me.grdBestellungen.EvrovanDGVEditColumns = Nothing
         Me.grdBestellungen.EvrovanDGVRegistryKey = "ADR_Details_Rg_KopfDaten"
-        Me.grdBestellungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Registry
+        Me.grdBestellungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         '
         'bNavBestellungen
         '
@@ -320,7 +320,7 @@ Partial Class AdrDetailsLieferantBestellungen
         Me.grdPositionen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn17)
         Me.grdPositionen.EvrovanDGVEditColumns = Nothing
         Me.grdPositionen.EvrovanDGVRegistryKey = "ADR_Details_Rg_PosDaten"
-        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Registry
+        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         '
         'Lfdnr
         '

@@ -194,7 +194,7 @@ Public Class AdrDetailsLieferantBestellungen
 
                 ' The cell is read by the column name "Vorgang", so renaming that grid column
                 ' breaks loading of the positions.
-                m_VorgangNummer = NZ(grdBestellungen.Rows(e.RowIndex).Cells("Vorgang").Value)
+                m_VorgangNummer = UtilString.NZ(grdBestellungen.Rows(e.RowIndex).Cells("Vorgang").Value)
                 grdElementeSetzen()
             Catch ex As Exception
             End Try

@@ -217,7 +217,7 @@ Partial Class AdrDetailsLieferant_SendeZeiten
         Me.btnZuweisen.Belletra_BorderRadius = 0
         Me.btnZuweisen.Belletra_BorderSize = 1
         Me.btnZuweisen.Belletra_UseCustomFlatDesign = False
-        Me.btnZuweisen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Medium
+        Me.btnZuweisen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnZuweisen.EvrovanClickOnEnter = False
         Me.btnZuweisen.EvrovanImageKey = "Zuweisen"
         '

@@ -378,7 +378,7 @@ Public Class AdrDetailsPersonalZeiten
     ''' </summary>
     Private Sub SatzAnlegen(nPause As Boolean)
 
-        Allgemein.AdrBaum.addEventLogEntry(Me.Name, "ZeitenErfassen")
+        AdrBaum.addEventLogEntry(Me.Name, "ZeitenErfassen")
 
         If Adresse Is Nothing Then Exit Sub
 
@@ -419,7 +419,7 @@ Public Class AdrDetailsPersonalZeiten
 
         Dim m_Druckengine As New FormAusdrucke()
         m_Druckengine.ConnectString = SQLConnect.ConnectionString
-        m_Druckengine.LokalerPfad = ProgPfad.LokalerPfad
+        m_Druckengine.LokalerPfad = App.ProgPfad.LokalerPfad
         m_Druckengine.Preview(drvZeit)
 
         ' The handed-over question follows the preview as well as the printout.
@@ -433,7 +433,7 @@ Public Class AdrDetailsPersonalZeiten
 
         Dim m_Druckengine As New FormAusdrucke()
         m_Druckengine.ConnectString = SQLConnect.ConnectionString
-        m_Druckengine.LokalerPfad = ProgPfad.LokalerPfad
+        m_Druckengine.LokalerPfad = App.ProgPfad.LokalerPfad
         m_Druckengine.Print(drvZeit, 0, False)
 
         FrageUebergebenSetzen()
@@ -450,7 +450,7 @@ Public Class AdrDetailsPersonalZeiten
         If ergebnis = DialogResult.OK Then
             Dim strDateiname As String
             ' Text.Encoding.UTF8 writes a byte order mark at the start of the file.
-            Dim encoding As Text.Encoding = Text.Encoding.UTF8
+            Dim encoding As System.Text.Encoding = System.Text.Encoding.UTF8
             Dim schreibeErgebnis As Boolean = True
             Dim writer As System.IO.StreamWriter = Nothing
 

@@ -51,7 +51,7 @@ Public Class AdrDetailsSelektion
         m_Adresse = nAdresse
         m_MainForm = nMainForm
 
-        Me.m_MainForm.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.ADR_SELEKTION_EIGENSCHAFTEN
+        Me.m_MainForm.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.AdressenSelektion
         m_Adresse.Nachlesen()
         m_KopfForm = TryCast(m_MainForm.SubFormHolderKopf.SubForm, AdrDetailsKopf)
         If m_KopfForm IsNot Nothing Then
@@ -233,7 +233,7 @@ Public Class AdrDetailsSelektion
             'Wert der Combo für die neue Adresse merken!
             'Da in der LoadFormular-Methode das DataSource der Combo neu erzeugt wird, muss dessen Wert auf jeden Fall wieder
             'gesetzt werden.
-            Dim sel As New Belletra.Adressen.Allgemein.AdrSelektion
+            Dim sel As New AdrSelektion
             sel.AdrGruppe = Me.m_Adresse.Gruppe
             sel.AdrNummer = Me.m_Adresse.Nummer
             sel.Userdef1 = cmbUserdef1.Text

@@ -184,7 +184,7 @@ Partial Class AdrDetailsTexte
         Me.txtVortextVorschau.EvrovanDataBoundProzentBox = False
         Me.txtVortextVorschau.EvrovanFormatEnabled = False
         Me.txtVortextVorschau.EvrovanFormatString = "#,##0.00"
-        Me.txtVortextVorschau.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Megerlin
+        Me.txtVortextVorschau.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtVortextVorschau.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVortextVorschau.EvrovanOnFocusTextSelected = False
         Me.txtVortextVorschau.EvrovanProzentAusgabeAktivieren = False
@@ -248,7 +248,7 @@ Partial Class AdrDetailsTexte
         Me.txtZahltextVorschau.EvrovanDataBoundProzentBox = False
         Me.txtZahltextVorschau.EvrovanFormatEnabled = False
         Me.txtZahltextVorschau.EvrovanFormatString = "#,##0.00"
-        Me.txtZahltextVorschau.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Megerlin
+        Me.txtZahltextVorschau.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtZahltextVorschau.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtZahltextVorschau.EvrovanOnFocusTextSelected = False
         Me.txtZahltextVorschau.EvrovanProzentAusgabeAktivieren = False
@@ -312,7 +312,7 @@ Partial Class AdrDetailsTexte
         Me.txtSchlusstextVorschau.EvrovanDataBoundProzentBox = False
         Me.txtSchlusstextVorschau.EvrovanFormatEnabled = False
         Me.txtSchlusstextVorschau.EvrovanFormatString = "#,##0.00"
-        Me.txtSchlusstextVorschau.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Megerlin
+        Me.txtSchlusstextVorschau.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtSchlusstextVorschau.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSchlusstextVorschau.EvrovanOnFocusTextSelected = False
         Me.txtSchlusstextVorschau.EvrovanProzentAusgabeAktivieren = False

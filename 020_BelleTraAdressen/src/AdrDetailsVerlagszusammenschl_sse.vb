@@ -48,7 +48,7 @@ Public Class AdrDetailsVerlagszusammenschlüsse
             .DataSource = SQLConnect.GetData("Select 0 as Nummer, '<undefiniert>' as Suchname UNION " & _
                                                                     "SELECT Nummer, Suchname " & _
                                                                                     "FROM Adressen " & _
-                                                                                    "WHERE Gruppe=" & GruppenID.AdrGruppeVerlag & " AND (TypID=" & LieferantTyp.Verlagsgruppe & " OR TypID=" & LieferantTyp.Verlag & ") " & _
+                                                                                    "WHERE Gruppe=" & AdrGruppe.Lieferant & " AND (TypID=" & LieferantTyp.Verlagszusammenschluss & " OR TypID=" & LieferantTyp.Standard & ") " & _
                                                                                     "ORDER BY Suchname", False)
             .ValueMember = "Nummer"
             .DisplayMember = "Suchname"
@@ -83,7 +83,7 @@ Public Class AdrDetailsVerlagszusammenschlüsse
                         ",[VerlagzusammenschlussBezeichnung]" & vbCrLf & _
                         ",[changed]" & vbCrLf & _
                         ",isnull([Auslieferung_AdrNummer],0) as Auslieferung_AdrNummer" & vbCrLf & _
-                        ",isnull([ZusammenSchluss_AdrNummer],0) as ZusammenSchluss_AdrNummer FROM Artikel_Verlagszuweisung WHERE Artikel_Verlagszuweisung.AdressNummer=" & m_Adresse.Nummer & " AND Artikel_Verlagszuweisung.AdressGruppe=" & BelleTra.Adressen.Allgemein.GruppenID.AdrGruppeVerlag
+                        ",isnull([ZusammenSchluss_AdrNummer],0) as ZusammenSchluss_AdrNummer FROM Artikel_Verlagszuweisung WHERE Artikel_Verlagszuweisung.AdressNummer=" & m_Adresse.Nummer & " AND Artikel_Verlagszuweisung.AdressGruppe=" & AdrGruppe.Lieferant
 
                         ' The result is editable; grid edits are written back through
                         ' m_SqlReKopf.SaveChanges.
@@ -338,7 +338,7 @@ Public Class AdrDetailsVerlagszusammenschlüsse
             Dim mPraefix = ArBack(i)
             ' Strips hyphens, dots and spaces, so " 978-3-12" becomes "978312" before the lookup
             ' and the insert.
-            mPraefix = UtilString.ReplaceMisc(mPraefix, {"-", ".", " "}, "")
+            mPraefix = Belletra.Export.UtilString.ReplaceMisc(mPraefix, {"-", ".", " "}, "")
 
             'Anlegen, wenn noch nicht vorhanden
 
@@ -370,27 +370,27 @@ Public Class AdrDetailsVerlagszusammenschlüsse
                         SQLConnect.RunSql("Update Artikel_Verlagszuweisung SET ZusammenSchluss_AdrNummer=0, Bezeichnung='', Auslieferung_AdrNummer=" & m_Adresse.Nummer & ", VerlagzusammenschlussBezeichnung='" & SqlText(Me.m_MainForm.AdrSqlRe.DataTable.Rows(0).Item("SuchName")) & "',Changed=1, AdressNummer=" & m_Adresse.Nummer & " WHERE ISBNPräfix='" & SqlText(mPraefix) & "'", True, True, 30)
 
 
-                    ElseIf m_MainForm.AdrSqlRe.DataTable.Rows(0).Item("TypID") = LieferantTyp.Verlagsgruppe Then
+                    ElseIf m_MainForm.AdrSqlRe.DataTable.Rows(0).Item("TypID") = LieferantTyp.Verlagszusammenschluss Then
 
                         ' NZ turns a missing address into 0, so no distributor is stored as 0.
-                        Dim mAuslieferungNummer As Integer = UtilInt.NZ(SQLConnect.DLookUp("Nummer", "Adressen", "Gruppe=" & GruppenID.AdrGruppeVerlag & " AND Nummer=" & m_MainForm.AdrSqlRe.DataTable.Rows(0).Item("AuslieferungID")), 0)
-                        Dim mAuslieferungsname As String = SQLConnect.DLookUp("Suchname", "Adressen", "Gruppe=" & GruppenID.AdrGruppeVerlag & " AND Nummer=" & m_MainForm.AdrSqlRe.DataTable.Rows(0).Item("AuslieferungID"))
+                        Dim mAuslieferungNummer As Integer = UtilInt.NZ(SQLConnect.DLookUp("Nummer", "Adressen", "Gruppe=" & AdrGruppe.Lieferant & " AND Nummer=" & m_MainForm.AdrSqlRe.DataTable.Rows(0).Item("AuslieferungID")), 0)
+                        Dim mAuslieferungsname As String = SQLConnect.DLookUp("Suchname", "Adressen", "Gruppe=" & AdrGruppe.Lieferant & " AND Nummer=" & m_MainForm.AdrSqlRe.DataTable.Rows(0).Item("AuslieferungID"))
 
                         SQLConnect.RunSql("Update Artikel_Verlagszuweisung SET ZusammenSchluss_AdrNummer=" & m_Adresse.Nummer & ", Bezeichnung='" & SqlText(Me.m_MainForm.AdrSqlRe.DataTable.Rows(0).Item("SuchName")) & "', Auslieferung_AdrNummer=" & mAuslieferungNummer & ", VerlagzusammenschlussBezeichnung='" & SqlText(mAuslieferungsname) & "',Changed=1, AdressNummer=" & m_Adresse.Nummer & " WHERE ISBNPräfix='" & SqlText(mPraefix) & "'", True, True, 30)
 
-                    ElseIf m_MainForm.AdrSqlRe.DataTable.Rows(0).Item("TypID") = LieferantTyp.SortenVerlag Then
+                    ElseIf m_MainForm.AdrSqlRe.DataTable.Rows(0).Item("TypID") = LieferantTyp.Standard Then
 
                         'Adresse dem Vereinbarungsdatensatz zugeordnet
 
-                        Dim mZusammenschlussNummer As Integer = UtilInt.NZ(SQLConnect.DLookUp("Nummer", "Adressen", "Gruppe=" & GruppenID.AdrGruppeVerlag & " AND Nummer=" & m_MainForm.AdrSqlRe.DataTable.Rows(0).Item("ZusammenSchlussID")), 0)
+                        Dim mZusammenschlussNummer As Integer = UtilInt.NZ(SQLConnect.DLookUp("Nummer", "Adressen", "Gruppe=" & AdrGruppe.Lieferant & " AND Nummer=" & m_MainForm.AdrSqlRe.DataTable.Rows(0).Item("ZusammenSchlussID")), 0)
 
 
-                        Dim mZusammenschlusssName As String = SQLConnect.DLookUp("Suchname", "Adressen", "Gruppe=" & GruppenID.AdrGruppeVerlag & " AND Nummer=" & m_MainForm.AdrSqlRe.DataTable.Rows(0).Item("ZusammenSchlussID"))
+                        Dim mZusammenschlusssName As String = SQLConnect.DLookUp("Suchname", "Adressen", "Gruppe=" & AdrGruppe.Lieferant & " AND Nummer=" & m_MainForm.AdrSqlRe.DataTable.Rows(0).Item("ZusammenSchlussID"))
                         ' The distributor is read from the publisher group found above, not from
                         ' the supplier itself. If the group is missing, both lookups search for
                         ' number 0.
-                        Dim mAuslieferungNummer As Integer = UtilInt.NZ(SQLConnect.DLookUp("AuslieferungID", "Adressen", "Gruppe=" & GruppenID.AdrGruppeVerlag & " AND Nummer=" & mZusammenschlussNummer), 0)
-                        Dim mAuslieferungsname As String = SQLConnect.DLookUp("Suchname", "Adressen", "Gruppe=" & GruppenID.AdrGruppeVerlag & " AND Nummer=" & mAuslieferungNummer)
+                        Dim mAuslieferungNummer As Integer = UtilInt.NZ(SQLConnect.DLookUp("AuslieferungID", "Adressen", "Gruppe=" & AdrGruppe.Lieferant & " AND Nummer=" & mZusammenschlussNummer), 0)
+                        Dim mAuslieferungsname As String = SQLConnect.DLookUp("Suchname", "Adressen", "Gruppe=" & AdrGruppe.Lieferant & " AND Nummer=" & mAuslieferungNummer)
 
                         SQLConnect.RunSql("Update Artikel_Verlagszuweisung SET ZusammenSchluss_AdrNummer=" & mZusammenschlussNummer & ", Bezeichnung='" & SqlText(mZusammenschlusssName) & "', Auslieferung_AdrNummer=" & mAuslieferungNummer & ", VerlagzusammenschlussBezeichnung='" & SqlText(mAuslieferungsname) & "',Changed=1, AdressNummer=" & m_Adresse.Nummer & " WHERE ISBNPräfix='" & SqlText(mPraefix) & "'", True, True, 30)
 

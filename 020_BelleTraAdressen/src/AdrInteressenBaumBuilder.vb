@@ -136,7 +136,7 @@ Public Class AdrInteressenBaumBuilder
                 ' The branch module is loaded by assembly name at run time. If it is missing,
                 ' the code goes to the Catch below.
                 Dim ClassLoader As New Quatero.Basis.Datentypen.ClassLoader("Belletra.Filialmodul2.Events, Version=1.0.0.0, Culture=neutral")
-                Dim EventStarter As Interfaces.IBelletraFilialmodul = TryCast(ClassLoader.GetInstanceByName("EventStarter"), Interfaces.IBelletraFilialmodul)
+                Dim EventStarter As Belletra.Basis.Interfaces.IBelletraFilialmodul = TryCast(ClassLoader.GetInstanceByName("EventStarter"), Belletra.Basis.Interfaces.IBelletraFilialmodul)
                 If Not EventStarter Is Nothing Then
                     EventStarter.SendeEinzelneAdresseInteressenDaten(m_Adr.Nummer, m_Adr.Gruppe)
                 Else

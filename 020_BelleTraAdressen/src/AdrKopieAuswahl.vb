@@ -78,36 +78,36 @@ Public Class AdrKopieAuswahlOption
     Property CopyAdrDokumente As Boolean
     Property CopyKDAnlagen As Boolean
 
-    Private m_RegSection As Basis.Registry.RegistrySection = Basis.Registry.RegistrySection.Adresse
+    Private m_RegSection As Quatero.Basis.Registry.RegistrySection = Quatero.Basis.Registry.RegistrySection.Adresse
 
     Public Sub New(nGruppe As AdrGruppe)
         Gruppe = nGruppe
         ' Every group other than Kunde is stored under the Konkurrenz section, so customers and
         ' competitors keep separate choices.
         If Gruppe = AdrGruppe.Kunde Then
-            m_RegSection = Basis.Registry.RegistrySection.Adresse
+            m_RegSection = Quatero.Basis.Registry.RegistrySection.Adresse
         Else
-            m_RegSection = Basis.Registry.RegistrySection.Konkurrenz
+            m_RegSection = Quatero.Basis.Registry.RegistrySection.Konkurrenz
         End If
     End Sub
     Public Sub LoadLocalDefaultOptionen()
-        CopyAdrKontakte = Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrKontakte", True)
-        CopyAdrNotizen = Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrNotizen", True)
-        CopyAdrSelektion = Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrSelektion", True)
-        CopyAdrInteressen = Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrInteressen", True)
-        CopyAdrHyperlinks = Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrHyperlinks", True)
-        CopyAdrDokumente = Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrDokumente", False)
-        CopyKDAnlagen = Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyKDAnlagen", True)
+        CopyAdrKontakte = Quatero.Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrKontakte", True)
+        CopyAdrNotizen = Quatero.Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrNotizen", True)
+        CopyAdrSelektion = Quatero.Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrSelektion", True)
+        CopyAdrInteressen = Quatero.Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrInteressen", True)
+        CopyAdrHyperlinks = Quatero.Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrHyperlinks", True)
+        CopyAdrDokumente = Quatero.Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrDokumente", False)
+        CopyKDAnlagen = Quatero.Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyKDAnlagen", True)
     End Sub
 
     Public Sub SaveLocalDefaultOptionen()
-        Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrKontakte", CopyAdrKontakte)
-        Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrNotizen", CopyAdrNotizen)
-        Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrSelektion", CopyAdrSelektion)
-        Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrInteressen", CopyAdrInteressen)
-        Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrHyperlinks", CopyAdrHyperlinks)
-        Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrDokumente", CopyAdrDokumente)
-        Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyKDAnlagen", CopyKDAnlagen)
+        Quatero.Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrKontakte", CopyAdrKontakte)
+        Quatero.Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrNotizen", CopyAdrNotizen)
+        Quatero.Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrSelektion", CopyAdrSelektion)
+        Quatero.Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrInteressen", CopyAdrInteressen)
+        Quatero.Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrHyperlinks", CopyAdrHyperlinks)
+        Quatero.Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrDokumente", CopyAdrDokumente)
+        Quatero.Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyKDAnlagen", CopyKDAnlagen)
     End Sub
 
 End Class

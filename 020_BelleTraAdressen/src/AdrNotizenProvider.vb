@@ -40,14 +40,14 @@ Public Class AdrNotizenProvider
     End Sub
 
     Public Shared Sub AdrNotizAnzeigen(nAdr As Adresse, nLogId As Integer)
-        AdrConnect.ShowAdresseDetail(nAdr, AdrBaum.AdressDetail.Notizen, nLogId)
+        AdrConnect.ShowAdresseDetail(nAdr, AdrBaum.AdressDetail.Notizen, {nLogId})
     End Sub
 
     Public Shared Function AdrNotizAdresseÄndern(nLogId As Integer, nAdrGruppe As AdrGruppe) As Boolean
         Dim notiz As AdrNotiz
         Dim adr As Allgemein.Adresse
         ' If no address is found for the group, the note is left unchanged and False is returned.
-        adr = Allgemein.Adresse.Suchen(nAdrGruppe)
+        adr = Adresse.Suchen(nAdrGruppe)
         If Not IsNothing(adr) Then
             notiz = New AdrNotiz(nLogId)
             notiz.AdrGruppe = nAdrGruppe

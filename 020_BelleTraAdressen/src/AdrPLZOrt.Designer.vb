@@ -57,7 +57,7 @@ Partial Class AdrPLZOrt
         Me.btnOK.Belletra_BorderRadius = 0
         Me.btnOK.Belletra_BorderSize = 1
         Me.btnOK.Belletra_UseCustomFlatDesign = False
-        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Fehler1
+        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOK.EvrovanClickOnEnter = False
         Me.btnOK.EvrovanImageKey = Nothing
         '
@@ -82,7 +82,7 @@ Partial Class AdrPLZOrt
         Me.btnAbbrechen.Belletra_BorderRadius = 0
         Me.btnAbbrechen.Belletra_BorderSize = 1
         Me.btnAbbrechen.Belletra_UseCustomFlatDesign = False
-        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Fehler1
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAbbrechen.EvrovanClickOnEnter = False
         Me.btnAbbrechen.EvrovanImageKey = Nothing
         '
@@ -107,7 +107,7 @@ Partial Class AdrPLZOrt
         Me.grdPLZ.EvrovanDGVColsNotInvisible = Nothing
         Me.grdPLZ.EvrovanDGVEditColumns = Nothing
         Me.grdPLZ.EvrovanDGVRegistryKey = ""
-        Me.grdPLZ.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.BelletraNichtKonfigurierbar
+        Me.grdPLZ.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdPLZ.EvrovanDGVStyle = True
         '
         'btnSuchen
@@ -132,7 +132,7 @@ Partial Class AdrPLZOrt
         Me.btnSuchen.Belletra_BorderRadius = 0
         Me.btnSuchen.Belletra_BorderSize = 1
         Me.btnSuchen.Belletra_UseCustomFlatDesign = False
-        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Fehler1
+        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnSuchen.EvrovanClickOnEnter = False
         Me.btnSuchen.EvrovanImageKey = "Suchen"
         '

@@ -18,7 +18,7 @@ Public Class AdrPLZOrt
 			Me.txtPLZ.Text = nPLZ
 		Else
 			If IsStringLeer(nOrt) = False Then
-				Me.AuswahlOrtschaft = New AdressePLZ(nOrt, AdressePLZ.SuchenNach.PLZ)
+				Me.AuswahlOrtschaft = New AdressePLZ With {.Ort = nOrt}
 				Me.txtOrt.Text = nOrt
 			End If
 		End If

@@ -125,11 +125,11 @@ Public Class AdrStapelEingrVorschau
                         grdAuswahl.Columns("AnzahlDebitoren").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
                         'Zahlen formatieren
-                        grdAuswahl.SetColumnFormat("MwStSatz", Quatero.Controls.EvrovanDataGridViewColumnFormat.NummerFormat)
-                        grdAuswahl.SetColumnFormat("Regie Skontosatz", Quatero.Controls.EvrovanDataGridViewColumnFormat.NummerFormat)
-                        grdAuswahl.SetColumnFormat("Projekt Skontosatz", Quatero.Controls.EvrovanDataGridViewColumnFormat.NummerFormat)
-                        grdAuswahl.SetColumnFormat("Rabatt", Quatero.Controls.EvrovanDataGridViewColumnFormat.NummerFormat)
-                        grdAuswahl.SetColumnFormat("Umsatz", Quatero.Controls.EvrovanDataGridViewColumnFormat.NummerFormat)
+                        grdAuswahl.SetColumnFormat("MwStSatz", Quatero.Controls.EvrovanDataGridViewColumnFormat.Betrag)
+                        grdAuswahl.SetColumnFormat("Regie Skontosatz", Quatero.Controls.EvrovanDataGridViewColumnFormat.Betrag)
+                        grdAuswahl.SetColumnFormat("Projekt Skontosatz", Quatero.Controls.EvrovanDataGridViewColumnFormat.Betrag)
+                        grdAuswahl.SetColumnFormat("Rabatt", Quatero.Controls.EvrovanDataGridViewColumnFormat.Betrag)
+                        grdAuswahl.SetColumnFormat("Umsatz", Quatero.Controls.EvrovanDataGridViewColumnFormat.Betrag)
                         grdAuswahl.SetColumnFormat("AnlageDatum", Quatero.Controls.EvrovanDataGridViewColumnFormat.Datum)
                         grdAuswahl.SetColumnFormat("UserDef11", Quatero.Controls.EvrovanDataGridViewColumnFormat.Datum)
                         grdAuswahl.SetColumnFormat("UserDef12", Quatero.Controls.EvrovanDataGridViewColumnFormat.Datum)
@@ -226,14 +226,14 @@ Public Class AdrStapelEingrVorschau
         End If
     End Sub
 
-    Public Function GetDruckSortierung() As lorreZo.DruckSortierung
-        Dim michDruck As New lorreZo.DruckSortierung
+    Public Function GetDruckSortierung() As DruckSortierung
+        Dim michDruck As New DruckSortierung
         michDruck.SortFeldName = Quatero.Basis.Datentypen.UtilString.NZ(cmbSortiertNach.SelectedValue)
         ' Any value other than "ASC", including no selection, sorts descending.
         If Quatero.Basis.Datentypen.UtilString.NZ(cmbSortierrichtung.SelectedValue) = "ASC" Then
-            michDruck.SortRichtung = lorreZo.DruckSortierung.SortRichtungOption.Aufsteigend
+            michDruck.SortRichtung = DruckSortierung.SortRichtungOption.ASC
         Else
-            michDruck.SortRichtung = lorreZo.DruckSortierung.SortRichtungOption.Absteigend
+            michDruck.SortRichtung = DruckSortierung.SortRichtungOption.DESC
         End If
         Return michDruck
     End Function

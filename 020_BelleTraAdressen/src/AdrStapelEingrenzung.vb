@@ -261,21 +261,21 @@ Public Class AdrStapelEingrenzung
         ergFilter.UnterGruppe = cmbGruppe.SelectedValue
         ' A range only goes into the filter when both ends are filled. The TextWurdeGeaendert
         ' handlers below copy one end into the other, so a single entry becomes an exact match.
-        If IsStringLeer(cmbSuchnameVon.Text) = False AndAlso IsStringLeer(cmbSuchnameBis.Text) = False Then
+        If UtilString.IsStringLeer(cmbSuchnameVon.Text) = False AndAlso UtilString.IsStringLeer(cmbSuchnameBis.Text) = False Then
             ergFilter.SuchnameVon = cmbSuchnameVon.Text
             ergFilter.SuchnameBis = cmbSuchnameBis.Text
         End If
-        If IsStringLeer(cmbName1Von.Text) = False AndAlso IsStringLeer(cmbName1Bis.Text) = False Then
+        If UtilString.IsStringLeer(cmbName1Von.Text) = False AndAlso UtilString.IsStringLeer(cmbName1Bis.Text) = False Then
             ergFilter.Name1Von = cmbName1Von.Text
             ergFilter.Name1Bis = cmbName1Bis.Text
         End If
-        If IsStringLeer(cmbNummerVon.Text) = False AndAlso IsStringLeer(cmbNummerBis.Text) = False Then
+        If UtilString.IsStringLeer(cmbNummerVon.Text) = False AndAlso UtilString.IsStringLeer(cmbNummerBis.Text) = False Then
             ' The filter's own current value is passed as the fallback for the conversion.
             ergFilter.NummerVon = UtilInt.NZ(cmbNummerVon.Text, ergFilter.NummerVon)
             ergFilter.NummerBis = UtilInt.NZ(cmbNummerBis.Text, ergFilter.NummerBis)
         End If
 
-        If IsStringLeer(txtStraßeVon.Text) = False AndAlso IsStringLeer(txtStraßeBis.Text) = False Then
+        If UtilString.IsStringLeer(txtStraßeVon.Text) = False AndAlso UtilString.IsStringLeer(txtStraßeBis.Text) = False Then
             ergFilter.StraßeVon = txtStraßeVon.Text
             ' The upper bound gets "zzz" appended so that a Bis entry acts as a prefix. For
             ' example, "Haupt" becomes "Hauptzzz", so "Hauptstraße" still sorts below the bound
@@ -283,21 +283,21 @@ Public Class AdrStapelEingrenzung
             ergFilter.StraßeBis = (txtStraßeBis.Text & "zzz")
         End If
 
-        If IsStringLeer(txtPLZVon.Text) = False AndAlso IsStringLeer(txtPLZBis.Text) = False Then
+        If UtilString.IsStringLeer(txtPLZVon.Text) = False AndAlso UtilString.IsStringLeer(txtPLZBis.Text) = False Then
             ergFilter.PLZVon = txtPLZVon.Text
             ' Same prefix widening as for the street. A PLZBis of "80" becomes "80zzz", so "80331"
             ' falls inside the range.
             ergFilter.PLZBis = (txtPLZBis.Text & "zzz")
         End If
 
-        If IsStringLeer(txtOrt.Text) = False Then
+        If UtilString.IsStringLeer(txtOrt.Text) = False Then
             ' Wrapped in % so the filter can match the town anywhere in the text.
             ergFilter.Ort = "%" & txtOrt.Text & "%"
         End If
 
 
         ' The empty first entry has empty text, so choosing it adds no selection filter.
-        If IsStringLeer(cmbSelektion.Text) = False Then
+        If UtilString.IsStringLeer(cmbSelektion.Text) = False Then
             Dim selektioneingrenzung As New BelleTra.Adressen.Allgemein.AdrEingrenzFilterFeldEingrenzung
 
             selektioneingrenzung.FilterFeldName = cmbSelektion.Text
@@ -305,12 +305,12 @@ Public Class AdrStapelEingrenzung
             ' Column 1 is UserDefNummer in the query at 734.
             selektioneingrenzung.FilterFeldUserDefNummer = CType(CType(cmbSelektion.SelectedItem, System.Data.DataRowView).Row.ItemArray(1), Integer)
             selektioneingrenzung.FilterVergleichMit = (UtilString.NZ(txtSelektion.Text))
-            selektioneingrenzung.FilterVergleich = AdrEingrenzFilterVergleichOption.mitEntsprChar
+            selektioneingrenzung.FilterVergleich = AdrEingrenzFilterVergleichOption.Gleich
 
             ergFilter.Selektion = selektioneingrenzung
         End If
 
-        If IsStringLeer(txtBemerkung.Text) = False Then
+        If UtilString.IsStringLeer(txtBemerkung.Text) = False Then
             ' Same contains pattern as for Ort.
             ergFilter.Bemerkung = "%" & txtBemerkung.Text & "%"
         End If
@@ -343,43 +343,43 @@ Public Class AdrStapelEingrenzung
 
     Private Sub cmbSuchnameVon_TextWurdeGeaendert(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSuchnameVon.TextWurdeGeaendert
         ' Mirrors the Von text into an empty Bis, so the pair stays complete for GetFilter.
-        If IsStringLeer(cmbSuchnameBis.Text) Then cmbSuchnameBis.Text = cmbSuchnameVon.Text
+        If UtilString.IsStringLeer(cmbSuchnameBis.Text) Then cmbSuchnameBis.Text = cmbSuchnameVon.Text
     End Sub
 
     Private Sub cmbSuchnameBis_TextWurdeGeaendert(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSuchnameBis.TextWurdeGeaendert
-        If IsStringLeer(cmbSuchnameVon.Text) Then cmbSuchnameVon.Text = cmbSuchnameBis.Text
+        If UtilString.IsStringLeer(cmbSuchnameVon.Text) Then cmbSuchnameVon.Text = cmbSuchnameBis.Text
     End Sub
 
     Private Sub cmbName1Von_TextWurdeGeaendert(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbName1Von.TextWurdeGeaendert
-        If IsStringLeer(cmbName1Bis.Text) Then cmbName1Bis.Text = cmbName1Von.Text
+        If UtilString.IsStringLeer(cmbName1Bis.Text) Then cmbName1Bis.Text = cmbName1Von.Text
     End Sub
 
     Private Sub cmbName1Bis_TextWurdeGeaendert(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbName1Bis.TextWurdeGeaendert
-        If IsStringLeer(cmbName1Von.Text) Then cmbName1Von.Text = cmbName1Bis.Text
+        If UtilString.IsStringLeer(cmbName1Von.Text) Then cmbName1Von.Text = cmbName1Bis.Text
     End Sub
 
     Private Sub cmbNummerVon_TextWurdeGeaendert(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbNummerVon.TextWurdeGeaendert
-        If IsStringLeer(cmbNummerBis.Text) Then cmbNummerBis.Text = cmbNummerVon.Text
+        If UtilString.IsStringLeer(cmbNummerBis.Text) Then cmbNummerBis.Text = cmbNummerVon.Text
     End Sub
 
     Private Sub cmbNummerBis_TextWurdeGeaendert(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbNummerBis.TextWurdeGeaendert
-        If IsStringLeer(cmbNummerVon.Text) Then cmbNummerVon.Text = cmbNummerBis.Text
+        If UtilString.IsStringLeer(cmbNummerVon.Text) Then cmbNummerVon.Text = cmbNummerBis.Text
     End Sub
 
     Private Sub txtStraßeVon_TextWurdeGeaendert(ByVal sender As Object, ByVal e As System.EventArgs)
-        If IsStringLeer(txtStraßeBis.Text) Then txtStraßeBis.Text = txtStraßeVon.Text
+        If UtilString.IsStringLeer(txtStraßeBis.Text) Then txtStraßeBis.Text = txtStraßeVon.Text
     End Sub
 
     Private Sub txtStraßeBis_TextWurdeGeaendert(ByVal sender As Object, ByVal e As System.EventArgs)
-        If IsStringLeer(txtStraßeVon.Text) Then txtStraßeVon.Text = txtStraßeBis.Text
+        If UtilString.IsStringLeer(txtStraßeVon.Text) Then txtStraßeVon.Text = txtStraßeBis.Text
     End Sub
 
     Private Sub txtPLZVon_TextWurdeGeaendert(ByVal sender As Object, ByVal e As System.EventArgs)
-        If IsStringLeer(txtPLZBis.Text) Then txtPLZBis.Text = txtPLZVon.Text
+        If UtilString.IsStringLeer(txtPLZBis.Text) Then txtPLZBis.Text = txtPLZVon.Text
     End Sub
 
     Private Sub txtPLZBis_TextWurdeGeaendert(ByVal sender As Object, ByVal e As System.EventArgs)
-        If IsStringLeer(txtPLZVon.Text) Then txtPLZVon.Text = txtPLZBis.Text
+        If UtilString.IsStringLeer(txtPLZVon.Text) Then txtPLZVon.Text = txtPLZBis.Text
     End Sub
 
     Private Sub cmbGruppe_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSelektion.TextChanged, cmbNummerBis.TextChanged, cmbNummerVon.TextChanged, cmbName1Von.TextChanged, cmbName1Bis.TextChanged, cmbGruppe.TextChanged, cmbSuchnameVon.TextChanged, cmbSuchnameBis.TextChanged

@@ -63,7 +63,7 @@ Partial Class AdrStapelSerienbrief
       Me.btnVorgabewerte_Vorlagen.Belletra_BorderRadius = 0
       Me.btnVorgabewerte_Vorlagen.Belletra_BorderSize = 1
       Me.btnVorgabewerte_Vorlagen.Belletra_UseCustomFlatDesign = False
-      Me.btnVorgabewerte_Vorlagen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Classic
+      Me.btnVorgabewerte_Vorlagen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
       Me.btnVorgabewerte_Vorlagen.EvrovanClickOnEnter = False
       Me.btnVorgabewerte_Vorlagen.EvrovanImageKey = ""
       '
@@ -91,7 +91,7 @@ Partial Class AdrStapelSerienbrief
       Me.btnDrucken.Belletra_BorderRadius = 0
       Me.btnDrucken.Belletra_BorderSize = 1
       Me.btnDrucken.Belletra_UseCustomFlatDesign = False
-      Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Full
+      Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
       Me.btnDrucken.EvrovanClickOnEnter = False
       Me.btnDrucken.EvrovanImageKey = "Word"
       '

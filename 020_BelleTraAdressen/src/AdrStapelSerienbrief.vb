@@ -81,7 +81,7 @@ Public Class AdrStapelSerienbrief
    End Sub
 
    Private Sub btnVorgabewerte_Vorlagen_Click(sender As Object, e As EventArgs) Handles btnVorgabewerte_Vorlagen.Click
-      Vorgaben.VorgabeApp.OpenVorgabewerte("Adressen", "Serienbriefe", True, Nothing, Vorgaben.VorgabeBaumConfigFile.Standard)
+      Vorgaben.VorgabeApp.OpenVorgabewerte("Adressen", "Serienbriefe", True, Nothing, Vorgaben.VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
       LoadcmbSerienbriefVorlage()
       ' The grid is reset so it picks up the reloaded table after the templates were edited.
       cmbSerienbriefVorlage.ResetDropDown()

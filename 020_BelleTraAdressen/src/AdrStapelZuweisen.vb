@@ -59,7 +59,7 @@ Public Class AdrStapelZuweisen
         ' The first row is a blank entry whose empty DataType falls to the text view. View columns
         ' carry UserDefNummer -1, while UserDef 1 to 10 are varchar and UserDef 11 and 12 are
         ' datetime.
-        cmbFeld.DataSource = SqlConnector.GetData("SELECT '' As Feldname, -1 As UserDefNummer, '' As DataType" & _
+        cmbFeld.DataSource = AdrConnect.SqlConnector.GetData("SELECT '' As Feldname, -1 As UserDefNummer, '' As DataType" & _
             " UNION ALL " & _
             " SELECT COLUMN_NAME As Feldname, -1 As UserDefNummer, DATA_TYPE As DataType FROM INFORMATION_SCHEMA.COLUMNS " & _
             " WHERE TABLE_NAME='AdrAuswahlView' AND COLUMN_NAME<>'UnterGruppe'" & _
@@ -129,7 +129,7 @@ Public Class AdrStapelZuweisen
             End If
 
             If EvrovanMsgBox.Show("Bei allen ausgewählten Adressen dem Feld '" & cmbFeld.Text & "' den Wert '" & GetWert() & "' zuweisen?" _
-                , Quatero.Basis.Forms.EvrovanMsgBoxStyle.JaAuswahl, "Zuweisen", "Nicht zuweisen") <> Forms.EvrovanMsgBoxResult.EvrovanYes Then
+                , Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Zuweisen", "Nicht zuweisen") <> Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
                 Return
             End If
 
@@ -146,7 +146,7 @@ Public Class AdrStapelZuweisen
             Dim nWert As String = GetWertSQLConform()
             Dim nUserDefNummer As Integer = GetUserDefNummer()
 
-            Dim nCount As Integer = FelderStapelZuweisen(nFeldName, nWert, nUserDefNummer)
+            Dim nCount As Integer = AdrConnect.FelderStapelZuweisen(nFeldName, nWert, nUserDefNummer)
 
             ' The message shows the value in its SQL form, quotes included.
             EvrovanMsgBox.Show("Bei " & nCount & " " & IIf(m_AdrStapelOption.Gruppe = AdrGruppe.Personal, "Personal", "Adresse(n)") & _
@@ -312,8 +312,8 @@ Public Class AdrStapelZuweisen
         Dim nTable As DataTable = SQLConnect.GetData("SELECT Nummer FROM Adressen WHERE Nummer>" & nSuchBegin & " AND Nummer< " & nSuchEnde & " And Gruppe=1 ORDER BY NUMMER ASC", False)
 
         If EvrovanMsgBox.Show(String.Format("Es wurden {0} Adressen gefunden.", nTable.Rows.Count.ToString) & " Sollen die Adress-Nummern nun angepasst werden?" & vbNewLine & _
-            "Diese Aktion kann nicht Rückgängig gemacht werden!", Forms.EvrovanMsgBoxStyle.JaAuswahl, _
-            "Adressnummern jetzt ändern", "Abbrechen", "Adress-Nummern im Stapel ändern") <> Forms.EvrovanMsgBoxResult.EvrovanYes Then
+            "Diese Aktion kann nicht Rückgängig gemacht werden!", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, _
+            "Adressnummern jetzt ändern", "Abbrechen", "Adress-Nummern im Stapel ändern") <> Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
             Return
         End If
 
@@ -392,8 +392,8 @@ Public Class AdrStapelZuweisen
         Dim nTable As DataTable = SQLConnect.GetData("SELECT Nummer FROM Adressen WHERE Nummer>" & nSuchBegin & " AND Nummer< " & nSuchEnde & " And Gruppe=1 ORDER BY NUMMER ASC", False)
 
         If EvrovanMsgBox.Show(String.Format("Es wurden {0} Adressen gefunden.", nTable.Rows.Count.ToString) & " Sollen die Adress-Nummern nun angepasst werden?" & vbNewLine & _
-                        "Diese Aktion kann nicht Rückgängig gemacht werden!", Forms.EvrovanMsgBoxStyle.JaAuswahl, _
-                        "Adressnummern jetzt ändern", "Abbrechen", "Adress-Nummern im Stapel ändern") <> Forms.EvrovanMsgBoxResult.EvrovanYes Then
+                        "Diese Aktion kann nicht Rückgängig gemacht werden!", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, _
+                        "Adressnummern jetzt ändern", "Abbrechen", "Adress-Nummern im Stapel ändern") <> Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
             Return
         End If
 
@@ -430,7 +430,7 @@ Public Class AdrStapelZuweisen
             nCheck.Nachlesen()
 
             Dim nNewNummer As Long = nCheck.Nummer + nSummandNummer
-            If Exists(nNewNummer, nCheck.Gruppe) Then
+            If Adresse.Exists(nNewNummer, nCheck.Gruppe) Then
                 nNichtOk.Add(nNewNummer)
             Else
                 nOk.Add(nNewNummer)

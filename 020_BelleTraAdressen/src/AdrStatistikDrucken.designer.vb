@@ -31,7 +31,7 @@ Partial Class AdrStatistikDrucken
         Me.btnDrucken = New Quatero.Controls.EvrovanButton()
         Me.btnAbbrechen = New Quatero.Controls.EvrovanButton()
         Me.BelletraLabel2 = New Quatero.Controls.EvrovanLabel()
-        Me.ctlVorlage = New lorreZo.LorreZoVorlageAuswahl()
+        Me.ctlVorlage = New quatero.Druckengine.evrovanDruckengineVorlageAuswahl()
         Me.btnFormulartypErstellen = New Quatero.Controls.EvrovanButton()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.BelletraGroupBox1.SuspendLayout()
@@ -172,11 +172,11 @@ Partial Class AdrStatistikDrucken
         Me.ctlVorlage.Size = New System.Drawing.Size(164, 22)
         Me.ctlVorlage.TabIndex = 8
         Me.ToolTip1.SetToolTip(Me.ctlVorlage, "Vorlage bearbeiten")
-        Me.ctlVorlage.EvrovanDatenpfad = Nothing
-        Me.ctlVorlage.belletraFormNummer = 6300
-        Me.ctlVorlage.BelletraLokalerPfad = Nothing
-        Me.ctlVorlage.belletraNurVorlagenDerFormNummer = False
-        Me.ctlVorlage.BelletraVorlageNr = 1
+        Me.ctlVorlage.evrovanDatenpfad = Nothing
+        Me.ctlVorlage.evrovanFormNummer = 6300
+        Me.ctlVorlage.evrovanLokalerPfad = Nothing
+        Me.ctlVorlage.evrovanNurVorlagenDerFormNummer = False
+        Me.ctlVorlage.evrovanVorlageNr = 1
         '
         'btnFormulartypErstellen
         '
@@ -227,7 +227,7 @@ Partial Class AdrStatistikDrucken
     Friend WithEvents dtpDatumVon As Quatero.Controls.EvrovanDateTimePicker
     Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents BelletraLabel2 As Quatero.Controls.EvrovanLabel
-    Friend WithEvents ctlVorlage As lorreZo.LorreZoVorlageAuswahl
+    Friend WithEvents ctlVorlage As quatero.Druckengine.evrovanDruckengineVorlageAuswahl
     Friend WithEvents btnFormulartypErstellen As Quatero.Controls.EvrovanButton
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
 End Class

@@ -29,8 +29,8 @@ Public Class AdrStatistikDrucken
 #Region "Form Initialize"
     Private Sub AdrStatistikDrucken_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         'Vorlagen Pfad zuweisen
-        ctlVorlage.EvrovanDatenpfad = Quatero.Basis.App.ProgPfad.DatenPfad
-        ctlVorlage.BelletraLokalerPfad = Quatero.Basis.App.ProgPfad.LokalerPfad
+        ctlVorlage.evrovanDatenpfad = Quatero.Basis.App.ProgPfad.DatenPfad
+        ctlVorlage.evrovanLokalerPfad = Quatero.Basis.App.ProgPfad.LokalerPfad
     End Sub
     Private Sub AdrStatistikDrucken_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Every other way of closing, such as Abbrechen or the window close box, reports Cancel to

@@ -117,7 +117,7 @@ Partial Class AdrVorgabeSMS
         Me.txtSenderNr.VorgabeInfoText = "Die Absender Telefonnummer beim senden der SMS."
         Me.txtSenderNr.VorgabeKey = "DORDERELOnline_SenderNr"
         Me.txtSenderNr.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Common
-        Me.txtSenderNr.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Only_Client
+        Me.txtSenderNr.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'BelletraLabel2
         '
@@ -140,7 +140,7 @@ Partial Class AdrVorgabeSMS
         Me.txtKennwort.VorgabeInfoText = "Passwort für den Zugang am Zalrezo SMS-Server"
         Me.txtKennwort.VorgabeKey = "DORDERELOnline_Password"
         Me.txtKennwort.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Common
-        Me.txtKennwort.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Only_Client
+        Me.txtKennwort.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'BelletraLabel1
         '
@@ -163,7 +163,7 @@ Partial Class AdrVorgabeSMS
         Me.txtBenutzerName.VorgabeInfoText = "Benutzername für den Zugang am Zalrezo SMS-Server."
         Me.txtBenutzerName.VorgabeKey = "DORDERELOnline_Username"
         Me.txtBenutzerName.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Common
-        Me.txtBenutzerName.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Only_Client
+        Me.txtBenutzerName.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'AdrVorgabeSMS
         '

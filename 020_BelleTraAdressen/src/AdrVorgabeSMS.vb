@@ -7,7 +7,7 @@ Public Class AdrVorgabeSMS
         Try
             Cursor = Cursors.WaitCursor
 
-            Dim sms As New BelleTra.Adressen.Allgemein.AdrSMS
+            Dim sms As New Quatero.Adressen.Allgemein.AdrSMS
             sms.VerbindungsLog()
 
         Catch ex As Exception
@@ -23,7 +23,7 @@ Public Class AdrVorgabeSMS
         Try
             Cursor = Cursors.WaitCursor
 
-            Dim sms As New BelleTra.Adressen.Allgemein.AdrSMS
+            Dim sms As New Quatero.Adressen.Allgemein.AdrSMS
             ' Sends the user name and password as currently typed; the sender number is not part
             ' of the test.
             ret = sms.LoginSoap(txtBenutzerName.Text, txtKennwort.Text)

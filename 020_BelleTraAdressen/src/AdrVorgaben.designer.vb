@@ -76,7 +76,7 @@ Partial Class AdrVorgaben
         Me.GroupBox1.VorgabeKey = Nothing
         Me.GroupBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Vorgaben
         Me.GroupBox1.VorgabeSelectedValue = -1
-        Me.GroupBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.NormalVorgabe
+        Me.GroupBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label11
         '
@@ -109,7 +109,7 @@ Partial Class AdrVorgaben
             "mehr als eine Adresse gefunden wird. "
         Me.chkAdrBaumSuchergebnisse.VorgabeKey = "AdrBaumSuchergebnisse"
         Me.chkAdrBaumSuchergebnisse.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programmeinstellungen
-        Me.chkAdrBaumSuchergebnisse.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.BenutzerVorgabe
+        Me.chkAdrBaumSuchergebnisse.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'VorgabeCheckBox6
         '
@@ -124,7 +124,7 @@ Partial Class AdrVorgaben
             "ll. Gilt nur wenn Eigener Nummernkreis für Adressgruppen aktiv. "
         Me.VorgabeCheckBox6.VorgabeKey = "AdrUnterGruppeAuswahl_NichtMehrAnzeigen"
         Me.VorgabeCheckBox6.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programmeinstellungen
-        Me.VorgabeCheckBox6.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.BenutzerVorgabe
+        Me.VorgabeCheckBox6.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label12
         '
@@ -147,7 +147,7 @@ Partial Class AdrVorgaben
         Me.VorgabeCheckBox4.VorgabeInfoText = "Bei Auswahl wird bei der Adresssuche auch nach Wortteilen gesucht."
         Me.VorgabeCheckBox4.VorgabeKey = "BaumUngenaueSuche"
         Me.VorgabeCheckBox4.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programmeinstellungen
-        Me.VorgabeCheckBox4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.BenutzerVorgabe
+        Me.VorgabeCheckBox4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label6
         '
@@ -170,7 +170,7 @@ Partial Class AdrVorgaben
         Me.VorgabeCheckBox1.VorgabeInfoText = "Interessenbaum ist komplett aufgeklappt beim öffnen des Formulars."
         Me.VorgabeCheckBox1.VorgabeKey = "InteressenBaumAufgeklappt"
         Me.VorgabeCheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programmeinstellungen
-        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.BenutzerVorgabe
+        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label2
         '
@@ -189,13 +189,13 @@ Partial Class AdrVorgaben
         Me.cmbAdressbaumeigenschaften.Name = "cmbAdressbaumeigenschaften"
         Me.cmbAdressbaumeigenschaften.Size = New System.Drawing.Size(176, 21)
         Me.cmbAdressbaumeigenschaften.TabIndex = 26
-        Me.cmbAdressbaumeigenschaften.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Short
+        Me.cmbAdressbaumeigenschaften.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbAdressbaumeigenschaften.VorgabeDefaultValue = "0"
         Me.cmbAdressbaumeigenschaften.VorgabeInfoText = "Auswahl ob alle Baumäste zu einer Adresse angezeigt werden sollen oder nur verwend" & _
             "ete Äste."
         Me.cmbAdressbaumeigenschaften.VorgabeKey = "Suche_DetailsBaumAnsicht"
         Me.cmbAdressbaumeigenschaften.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programmeinstellungen
-        Me.cmbAdressbaumeigenschaften.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.BenutzerVorgabe
+        Me.cmbAdressbaumeigenschaften.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label16
         '
@@ -218,7 +218,7 @@ Partial Class AdrVorgaben
         Me.chkAdressenZählen.VorgabeInfoText = "Beim Aufbau des Adressbaumes die bereits verarbeiteten Adressen hochzählen."
         Me.chkAdressenZählen.VorgabeKey = "SucheBaum_AdressenHochzaehlen"
         Me.chkAdressenZählen.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programmeinstellungen
-        Me.chkAdressenZählen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.BenutzerVorgabe
+        Me.chkAdressenZählen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label3
         '
@@ -237,12 +237,12 @@ Partial Class AdrVorgaben
         Me.cmbVorgSuchFelder.Name = "cmbVorgSuchFelder"
         Me.cmbVorgSuchFelder.Size = New System.Drawing.Size(176, 21)
         Me.cmbVorgSuchFelder.TabIndex = 8
-        Me.cmbVorgSuchFelder.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Short
+        Me.cmbVorgSuchFelder.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbVorgSuchFelder.VorgabeDefaultValue = "0"
         Me.cmbVorgSuchFelder.VorgabeInfoText = "Auswahl welche Felder bei der Baum und Erweitertensuche durchsucht werden sollen."
         Me.cmbVorgSuchFelder.VorgabeKey = "Suche_FelderOption"
         Me.cmbVorgSuchFelder.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programmeinstellungen
-        Me.cmbVorgSuchFelder.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.BenutzerVorgabe
+        Me.cmbVorgSuchFelder.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'GroupBox2
         '
@@ -281,12 +281,12 @@ Partial Class AdrVorgaben
         Me.cmbAdrBaumSortierung.Name = "cmbAdrBaumSortierung"
         Me.cmbAdrBaumSortierung.Size = New System.Drawing.Size(176, 21)
         Me.cmbAdrBaumSortierung.TabIndex = 40
-        Me.cmbAdrBaumSortierung.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Short
+        Me.cmbAdrBaumSortierung.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbAdrBaumSortierung.VorgabeDefaultValue = "0"
         Me.cmbAdrBaumSortierung.VorgabeInfoText = "Auswahl nach was das Suchergebnis im Baum sortiert werden soll."
         Me.cmbAdrBaumSortierung.VorgabeKey = "AdrSucheBaumSort"
         Me.cmbAdrBaumSortierung.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programmeinstellungen
-        Me.cmbAdrBaumSortierung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.NormalVorgabe
+        Me.cmbAdrBaumSortierung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label4
         '
@@ -311,7 +311,7 @@ Partial Class AdrVorgaben
         Me.VorgabeCheckBox3.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox3.VorgabeKey = "Adr_NeueNummerUntergruppenSpez"
         Me.VorgabeCheckBox3.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Vorgaben
-        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.NormalVorgabe
+        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label8
         '
@@ -336,7 +336,7 @@ Partial Class AdrVorgaben
         Me.CheckBox1.VorgabeInfoText = Nothing
         Me.CheckBox1.VorgabeKey = "blnFrageAdresseKopieren"
         Me.CheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Vorgaben
-        Me.CheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.NormalVorgabe
+        Me.CheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label5
         '
@@ -357,12 +357,12 @@ Partial Class AdrVorgaben
         Me.cmbAdressbaumansicht.Size = New System.Drawing.Size(176, 21)
         Me.cmbAdressbaumansicht.TabIndex = 32
         Me.cmbAdressbaumansicht.Visible = False
-        Me.cmbAdressbaumansicht.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Short
+        Me.cmbAdressbaumansicht.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbAdressbaumansicht.VorgabeDefaultValue = "0"
         Me.cmbAdressbaumansicht.VorgabeInfoText = "Auswahl welche Informationen im Baum angezeigt werden sollen."
         Me.cmbAdressbaumansicht.VorgabeKey = "Adr_Adressbaumansicht"
         Me.cmbAdressbaumansicht.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programmeinstellungen
-        Me.cmbAdressbaumansicht.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.NormalVorgabe
+        Me.cmbAdressbaumansicht.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'AdrVorgaben
         '

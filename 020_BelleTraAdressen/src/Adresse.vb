@@ -62,7 +62,7 @@ Public Class Adresse
         Select Case VorgabeInt.GetVorgabewert("AdrSucheBaumSort", 0)
             Case 0 'GetNextAdresse
 
-                nRetVal.Nummer = UtilInt.NZ(SqlConnector.GetOneValue("SELECT Min(Nummer) As Nummer FROM Adressen WHERE Gruppe=" & Me.Gruppe & " AND Nummer > " & Me.Nummer, False))
+                nRetVal.Nummer = UtilInt.NZ(AdrConnect.SqlConnector.GetOneValue("SELECT Min(Nummer) As Nummer FROM Adressen WHERE Gruppe=" & Me.Gruppe & " AND Nummer > " & Me.Nummer, False))
 
             Case 1  'GetNextAdresseSuchName
 
@@ -75,7 +75,7 @@ Public Class Adresse
                 ' The number is appended to the name so equal names still give a strict order,
                 ' e.g. SuchName Meier with number 12 compares as Meier12. The digits compare as
                 ' text, so Meier9 comes after Meier12.
-                nRetVal.Nummer = UtilInt.NZ(SqlConnector.GetOneValue("SELECT TOP 1 Nummer FROM Adressen WHERE Gruppe=" & Me.Gruppe & " AND SuchName + CONVERT(nvarchar, Nummer) > '" & Replace(SuchName, "'", "''") & Me.Nummer & "' ORDER BY SuchName + Convert(nvarchar, Nummer) ASC ", False))
+                nRetVal.Nummer = UtilInt.NZ(AdrConnect.SqlConnector.GetOneValue("SELECT TOP 1 Nummer FROM Adressen WHERE Gruppe=" & Me.Gruppe & " AND SuchName + CONVERT(nvarchar, Nummer) > '" & Replace(SuchName, "'", "''") & Me.Nummer & "' ORDER BY SuchName + Convert(nvarchar, Nummer) ASC ", False))
 
             Case 2 'GetNextAdresse_Name1
 
@@ -83,7 +83,7 @@ Public Class Adresse
                     Nachlesen()
                 End If
 
-                nRetVal.Nummer = UtilInt.NZ(SqlConnector.GetOneValue("SELECT TOP 1 Nummer FROM Adressen WHERE Gruppe=" & Me.Gruppe & " AND Name1 + Convert(nvarchar, Nummer)> '" & Replace(Me.Name1, "'", "''") & Me.Nummer & "' ORDER BY Name1 + Convert(nvarchar, Nummer) ASC ", False))
+                nRetVal.Nummer = UtilInt.NZ(AdrConnect.SqlConnector.GetOneValue("SELECT TOP 1 Nummer FROM Adressen WHERE Gruppe=" & Me.Gruppe & " AND Name1 + Convert(nvarchar, Nummer)> '" & Replace(Me.Name1, "'", "''") & Me.Nummer & "' ORDER BY Name1 + Convert(nvarchar, Nummer) ASC ", False))
 
         End Select
 
@@ -94,7 +94,7 @@ Public Class Adresse
 
             ' The wrap goes to the lowest number even in the name-sorted modes. In an empty group
             ' Nummer stays 0.
-            nRetVal.Nummer = UtilInt.NZ(SqlConnector.GetOneValue("Select TOP 1 Nummer FROM Adressen WHERE Gruppe=" & Me.Gruppe & " ORDER BY Nummer ASC", False))
+            nRetVal.Nummer = UtilInt.NZ(AdrConnect.SqlConnector.GetOneValue("Select TOP 1 Nummer FROM Adressen WHERE Gruppe=" & Me.Gruppe & " ORDER BY Nummer ASC", False))
 
         End If
 
@@ -115,7 +115,7 @@ Public Class Adresse
             Dim VorschauAnzeigen As Boolean = False
             ' Yes shows a preview, No prints directly, and any other answer leaves without
             ' printing.
-            Select Case EvrovanMsgBox.Show("Soll der Kassenbeleg als Vorschau angezeigt werden?", EvrovanMsgBoxStyle.YesNoCancel, "Vorschau anzeigen", "Kassenbeleg drucken", "Beleg nachdrucken")
+            Select Case EvrovanMsgBox.Show("Soll der Kassenbeleg als Vorschau angezeigt werden?", EvrovanMsgBoxStyle.ButtonYesNo, "Vorschau anzeigen", "Kassenbeleg drucken", "Beleg nachdrucken")
                 Case EvrovanMsgBoxResult.EvrovanYes
                     VorschauAnzeigen = True
                 Case EvrovanMsgBoxResult.EvrovanNo
@@ -210,7 +210,7 @@ Public Class Adresse
 
             Case 0 'GetPreviousAdresse
 
-                nRetVal.Nummer = UtilInt.NZ(SqlConnector.GetOneValue("SELECT Max(Nummer) As Nummer FROM Adressen WHERE Gruppe=" & Me.Gruppe & " AND Nummer < " & Me.Nummer, False))
+                nRetVal.Nummer = UtilInt.NZ(AdrConnect.SqlConnector.GetOneValue("SELECT Max(Nummer) As Nummer FROM Adressen WHERE Gruppe=" & Me.Gruppe & " AND Nummer < " & Me.Nummer, False))
 
             Case 1 'GetPreviousAdresseSuchName
 
@@ -220,7 +220,7 @@ Public Class Adresse
 
                 ' ltrim(str(Nummer)) gives the same digits as CONVERT in GetNextAdresse for whole
                 ' numbers, so both directions compare the same key.
-                nRetVal.Nummer = UtilInt.NZ(SqlConnector.GetOneValue("SELECT TOP 1 Nummer FROM Adressen WHERE Gruppe=" & Me.Gruppe & " AND SuchName + ltrim(str(Nummer)) < '" & SuchName.Replace("'", "''") & Me.Nummer & "' ORDER BY SuchName + ltrim(str(Nummer)) DESC ", False))
+                nRetVal.Nummer = UtilInt.NZ(AdrConnect.SqlConnector.GetOneValue("SELECT TOP 1 Nummer FROM Adressen WHERE Gruppe=" & Me.Gruppe & " AND SuchName + ltrim(str(Nummer)) < '" & SuchName.Replace("'", "''") & Me.Nummer & "' ORDER BY SuchName + ltrim(str(Nummer)) DESC ", False))
 
             Case 2 'GetPreviousAdresse_Name1
 
@@ -228,7 +228,7 @@ Public Class Adresse
                     Nachlesen()
                 End If
 
-                nRetVal.Nummer = UtilInt.NZ(SqlConnector.GetOneValue("SELECT TOP 1 Nummer FROM Adressen WHERE Gruppe=" & Me.Gruppe & " AND Name1 + ltrim(str(Nummer)) < '" & Replace(Me.Name1, "'", "''") & Me.Nummer & "' ORDER BY Name1 + ltrim(str(Nummer)) DESC ", False))
+                nRetVal.Nummer = UtilInt.NZ(AdrConnect.SqlConnector.GetOneValue("SELECT TOP 1 Nummer FROM Adressen WHERE Gruppe=" & Me.Gruppe & " AND Name1 + ltrim(str(Nummer)) < '" & Replace(Me.Name1, "'", "''") & Me.Nummer & "' ORDER BY Name1 + ltrim(str(Nummer)) DESC ", False))
 
         End Select
 
@@ -237,7 +237,7 @@ Public Class Adresse
         ' The wrap goes to the highest number, even in the name-sorted modes.
         If nRetVal.Nummer <= 0 Then 'keine Adresse gefunden dann gehe zur letzten 
 
-            nRetVal.Nummer = UtilInt.NZ(SqlConnector.GetOneValue("Select TOP 1 Nummer FROM Adressen WHERE Gruppe=" & Me.Gruppe & " ORDER BY Nummer DESC", False))
+            nRetVal.Nummer = UtilInt.NZ(AdrConnect.SqlConnector.GetOneValue("Select TOP 1 Nummer FROM Adressen WHERE Gruppe=" & Me.Gruppe & " ORDER BY Nummer DESC", False))
 
         End If
 
@@ -251,7 +251,7 @@ Public Class Adresse
     ''' </summary>
     Public Function GetAdrStatistikSummen() As AdrStatistikSummen
 
-        Dim cmd As SqlClient.SqlCommand = SqlConnector.CreateSqlCommand
+        Dim cmd As SqlClient.SqlCommand = AdrConnect.SqlConnector.CreateSqlCommand
 
         Dim tmpdat As Date = UtilDate.NZ(VorgabeStr.GetVorgabewert("AdressenStatistikAbDatum ", "01.01.1900"))
 
@@ -277,7 +277,7 @@ Public Class Adresse
 
         Dim nAdrStatistikSummen As New AdrStatistikSummen
 
-        Dim res As DataTable = SqlConnector.GetData(cmd, False)
+        Dim res As DataTable = AdrConnect.SqlConnector.GetData(cmd, False)
 
         ' At most one row per IstEigen value. A side with no documents keeps its initial values.
         For Each rw As DataRow In res.Rows
@@ -306,7 +306,7 @@ Public Class Adresse
         cmd.Parameters.AddWithValue("@Gruppe", Me.Gruppe)
         cmd.Parameters.AddWithValue("@Nummer", Me.Nummer)
 
-        res = SqlConnector.GetData(cmd, False)
+        res = AdrConnect.SqlConnector.GetData(cmd, False)
         If res.Rows.Count > 0 Then
             ' An aggregate without GROUP BY always returns one row, so the NULL MinvonDatum is
             ' what shows that no own documents exist.
@@ -543,7 +543,7 @@ Public Class Adresse
         cmd.ExecuteNonQuery()
         ' Postal addresses move only when the new address has none. Otherwise the old rows stay
         ' under the old number.
-        If SqlConnector.DCount("KundenNr", "[Adressen_Anschrift]", "KundenNr=" & nAdrNeu.Nummer & " AND KundenGruppe=" & nAdrNeu.Gruppe) > 0 Then
+        If AdrConnect.SqlConnector.DCount("KundenNr", "[Adressen_Anschrift]", "KundenNr=" & nAdrNeu.Nummer & " AND KundenGruppe=" & nAdrNeu.Gruppe) > 0 Then
         Else
             cmd.CommandText = "UPDATE Adressen_Anschrift SET KundenNr=@AdrNummerNeu, KundenGruppe=@AdrGruppeNeu WHERE KundenGruppe=@AdrGruppeAlt AND KundenNr=@AdrNummerAlt"
             cmd.ExecuteNonQuery()
@@ -558,7 +558,7 @@ Public Class Adresse
 
             'Telefon-Zeile anfügen
             cmd.CommandText = "SELECT TOP 1 ZeilenNr FROM AdressenTelefon WHERE AdrGruppe=@AdrGruppeNeu AND AdrNummer=@AdrNummerNeu ORDER BY ZeilenNr DESC"
-            Dim ResultTable As System.Data.DataTable = SqlConnector.GetData(cmd, False)
+            Dim ResultTable As System.Data.DataTable = AdrConnect.SqlConnector.GetData(cmd, False)
             Dim ZeilenNr As Integer
             If Not ResultTable Is Nothing AndAlso ResultTable.Rows.Count > 0 Then
                 ZeilenNr = CType(Val(UtilInt.NZ(ResultTable.Rows(0).Item("ZeilenNr"))), Integer)
@@ -576,7 +576,7 @@ Public Class Adresse
                 cmd.ExecuteNonQuery()
             Else
                 cmd.CommandText = "SELECT ID, AdrGruppe, AdrNummer, ZeilenNr FROM AdressenTelefon WHERE AdrNummer=@AdrNummerAlt AND AdrGruppe=@AdrGruppeAlt"
-                Dim ResultSet As SqlConnectResult = SqlConnector.GetDataEdit(cmd)
+                Dim ResultSet As SqlConnectResult = AdrConnect.SqlConnector.GetDataEdit(cmd)
                 If Not ResultSet Is Nothing AndAlso Not ResultSet.DataTable Is Nothing Then
                     ' The SELECT has no ORDER BY, so the new line numbers follow the order in
                     ' which the rows come back.
@@ -598,7 +598,7 @@ Public Class Adresse
             ' If the new address has any non-empty Userdef field, its row wins and the old row is
             ' dropped. Otherwise the new, empty row is dropped and the old row is moved over, so
             ' at most one row remains.
-            Dim ResultTable2 As System.Data.DataTable = SqlConnector.GetData(cmd, False)
+            Dim ResultTable2 As System.Data.DataTable = AdrConnect.SqlConnector.GetData(cmd, False)
             If Not ResultTable2 Is Nothing AndAlso ResultTable2.Rows.Count > 0 Then
                 cmd.CommandText = "DELETE FROM AdressenUserdef WHERE AdrNummer=@AdrNummerAlt AND AdrGruppe=@AdrGruppeAlt"
                 cmd.ExecuteNonQuery()
@@ -685,7 +685,7 @@ Public Class Adresse
 
         ' The server is taken from the current connection string, so every branch database is
         ' expected on that same server.
-        Dim ServerName As String = UtilString.CutBetweenChar(SqlConnector.ConnectionString, "Data Source=", ";")
+        Dim ServerName As String = UtilString.CutBetweenChar(AdrConnect.SqlConnector.ConnectionString, "Data Source=", ";")
 
         cmd.Connection = Conn
         cmd.Connection.ConnectionString = "Data Source=" & ServerName & ";Initial Catalog=dordeRelReplikationDB;User ID=sa;Password=PASSWORD_PLACEHOLDER;;Asynchronous Processing=true"
@@ -770,13 +770,13 @@ Public Class Adresse
         ' The looked-up string is converted to Boolean under Option Strict Off: "0" or a missing
         ' value is False, any other number is True. When True, every branch database is handled
         ' and NummerInAdressTabelleÄndern is ignored.
-        If UtilString.NZ(SqlConnector.DLookUp("Wert", "Vorgaben", "Feldname = 'FILIALMOD_EinServer_ADR'"), "0") Then
+        If UtilString.NZ(AdrConnect.SqlConnector.DLookUp("Wert", "Vorgaben", "Feldname = 'FILIALMOD_EinServer_ADR'"), "0") Then
 
             NummerÄndernAlleFilialen(nNummerÄndernOption, nAdrNeu, nAdrAlt)
 
         Else
 
-            Dim cmd As SqlClient.SqlCommand = SqlConnector.CreateSqlCommand
+            Dim cmd As SqlClient.SqlCommand = AdrConnect.SqlConnector.CreateSqlCommand
             cmd.CommandType = CommandType.Text
 
             cmd.Parameters.AddWithValue("@AdrNummerNeu", nAdrNeu.Nummer)
@@ -805,7 +805,7 @@ Public Class Adresse
             cmd.ExecuteNonQuery()
             ' If the new address already has interests, the old ones are deleted instead of
             ' merged.
-            If SqlConnector.DCount("InteressenID", "[AdressenInteressen Neu]", "AdrNr=" & nAdrNeu.Nummer & " AND AdrGruppe=" & nAdrNeu.Gruppe) > 0 Then
+            If AdrConnect.SqlConnector.DCount("InteressenID", "[AdressenInteressen Neu]", "AdrNr=" & nAdrNeu.Nummer & " AND AdrGruppe=" & nAdrNeu.Gruppe) > 0 Then
                 cmd.CommandText = "DELETE FROM [AdressenInteressen Neu] WHERE AdrNr=@AdrNummerAlt AND AdrGruppe=@AdrGruppeAlt"
                 cmd.ExecuteNonQuery()
             Else
@@ -827,7 +827,7 @@ Public Class Adresse
 
             ' Artikel_KundenReservierung is keyed by KundenNr alone, without a group, and is only
             ' touched for customers.
-            If nAdrNeu.Gruppe = AdrGruppe.Kunden Then
+            If nAdrNeu.Gruppe = AdrGruppe.Kunde Then
                 cmd.CommandText = "UPDATE Artikel_KundenReservierung SET KundenNr=@AdrNummerNeu WHERE KundenNr=@AdrNummerAlt"
                 cmd.ExecuteNonQuery()
             End If
@@ -847,7 +847,7 @@ Public Class Adresse
             cmd.ExecuteNonQuery()
             ' Postal addresses move only when the new address has none. Otherwise the old rows
             ' stay under the old number.
-            If SqlConnector.DCount("KundenNr", "[Adressen_Anschrift]", "KundenNr=" & nAdrNeu.Nummer & " AND KundenGruppe=" & nAdrNeu.Gruppe) > 0 Then
+            If AdrConnect.SqlConnector.DCount("KundenNr", "[Adressen_Anschrift]", "KundenNr=" & nAdrNeu.Nummer & " AND KundenGruppe=" & nAdrNeu.Gruppe) > 0 Then
             Else
                 cmd.CommandText = "UPDATE Adressen_Anschrift SET KundenNr=@AdrNummerNeu, KundenGruppe=@AdrGruppeNeu WHERE KundenGruppe=@AdrGruppeAlt AND KundenNr=@AdrNummerAlt"
                 cmd.ExecuteNonQuery()
@@ -866,7 +866,7 @@ Public Class Adresse
             If nNummerÄndernOption = NummerÄndernOption.AdressenZusammenführen Then
                 'Telefon-Zeile anfügen
                 cmd.CommandText = "SELECT TOP 1 ZeilenNr FROM AdressenTelefon WHERE AdrGruppe=@AdrGruppeNeu AND AdrNummer=@AdrNummerNeu ORDER BY ZeilenNr DESC"
-                Dim ResultTable As System.Data.DataTable = SqlConnector.GetData(cmd, False)
+                Dim ResultTable As System.Data.DataTable = AdrConnect.SqlConnector.GetData(cmd, False)
                 Dim ZeilenNr As Integer
                 If Not ResultTable Is Nothing AndAlso ResultTable.Rows.Count > 0 Then
                     ZeilenNr = CType(Val(UtilInt.NZ(ResultTable.Rows(0).Item("ZeilenNr"))), Integer)
@@ -883,7 +883,7 @@ Public Class Adresse
                     cmd.ExecuteNonQuery()
                 Else
                     cmd.CommandText = "SELECT ID, AdrGruppe, AdrNummer, ZeilenNr FROM AdressenTelefon WHERE AdrNummer=@AdrNummerAlt AND AdrGruppe=@AdrGruppeAlt"
-                    Dim ResultSet As SqlConnectResult = SqlConnector.GetDataEdit(cmd)
+                    Dim ResultSet As SqlConnectResult = AdrConnect.SqlConnector.GetDataEdit(cmd)
                     If Not ResultSet Is Nothing AndAlso Not ResultSet.DataTable Is Nothing Then
                         For Each rw As DataRow In ResultSet.DataTable.Rows
                             rw.Item("AdrNummer") = nAdrNeu.Nummer
@@ -902,7 +902,7 @@ Public Class Adresse
                 ' If the new address has any non-empty Userdef field, its row wins and the old row
                 ' is dropped. Otherwise the new, empty row is dropped and the old row is moved
                 ' over, so at most one row remains.
-                Dim ResultTable2 As System.Data.DataTable = SqlConnector.GetData(cmd, False)
+                Dim ResultTable2 As System.Data.DataTable = AdrConnect.SqlConnector.GetData(cmd, False)
                 If Not ResultTable2 Is Nothing AndAlso ResultTable2.Rows.Count > 0 Then
                     cmd.CommandText = "DELETE FROM AdressenUserdef WHERE AdrNummer=@AdrNummerAlt AND AdrGruppe=@AdrGruppeAlt"
                     cmd.ExecuteNonQuery()
@@ -1018,7 +1018,7 @@ Public Class Adresse
             Else
                 ' Renumbering without merge moves Userdef and phone rows as they are. The new
                 ' address's Userdef row is dropped beforehand only for customers.
-                If nAdrNeu.Gruppe = AdrGruppe.Kunden Then
+                If nAdrNeu.Gruppe = AdrGruppe.Kunde Then
                     cmd.CommandText = "DELETE FROM AdressenUserdef WHERE AdrNummer=@AdrNummerNeu AND AdrGruppe=@AdrGruppeNeu"
                     cmd.ExecuteNonQuery()
                 End If
@@ -1031,7 +1031,7 @@ Public Class Adresse
                 ' These supplier tables are keyed by number alone. The Vorgaben values are
                 ' rewritten only where they held the old number; LIKE with a plain number has no
                 ' wildcards and compares like equality.
-                If nAdrNeu.Gruppe = AdrGruppe.Lieferanten Then
+                If nAdrNeu.Gruppe = AdrGruppe.Lieferant Then
                     cmd.CommandText = "UPDATE Artikel_LieferantBestellungen SET LieferantNr=@AdrNummerNeu WHERE LieferantNr=@AdrNummerAlt"
                     cmd.ExecuteNonQuery()
                     cmd.CommandText = "UPDATE Artikel_Verlagszuweisung SET AdressNummer=@AdrNummerNeu WHERE AdressNummer=@AdrNummerAlt"
@@ -1095,14 +1095,14 @@ Public Class Adresse
     Private Shared Function KD_GetBaumIDFromObjektID(ByVal Typ As Integer, ByVal ObjektID As Integer) As Integer
 
         ' Returns 0 when no node matches.
-        Return UtilInt.NZ(SqlConnector.DLookUp("BaumID", "KD_Baum", "Typ=" & Typ & " AND ObjektID=" & ObjektID))
+        Return UtilInt.NZ(AdrConnect.SqlConnector.DLookUp("BaumID", "KD_Baum", "Typ=" & Typ & " AND ObjektID=" & ObjektID))
 
     End Function
 
     Private Shared Function KD_GetDirectChildID(ByVal Typ As Integer, ByVal BaumID As Integer) As Integer
 
         ' Returns 0 when the node has no direct child of that type.
-        Return UtilInt.NZ(SqlConnector.DLookUp("BaumID", "KD_Baum", "ParentID=" & BaumID & " AND Typ=" & Typ))
+        Return UtilInt.NZ(AdrConnect.SqlConnector.DLookUp("BaumID", "KD_Baum", "ParentID=" & BaumID & " AND Typ=" & Typ))
 
     End Function
 
@@ -1122,7 +1122,7 @@ Public Class Adresse
         If BaumID_NodeAdrExistNew = 0 Then
 
             'Neue Adresse ist im Kundendienst noch nicht angelegt, darum einfach umwidmen
-            SqlConnector.RunSql("UPDATE KD_Baum SET ObjektID=" & AdrNummerNeu & " WHERE Typ=" & KD_OBJECTTYP_ADRESSE & " AND ObjektID=" & AdrNummerAlt, True, True, 30)
+            AdrConnect.SqlConnector.RunSql("UPDATE KD_Baum SET ObjektID=" & AdrNummerNeu & " WHERE Typ=" & KD_OBJECTTYP_ADRESSE & " AND ObjektID=" & AdrNummerAlt, True, True, 30)
 
         Else
             'Beide Adressen existieren im Kundendienst. Jetzt gilt es diese 2 Nodes zu verschmelzen
@@ -1133,27 +1133,27 @@ Public Class Adresse
             ' When both addresses have this child, the old child node is deleted. Its children and
             ' KD_Meßwerte rows move to the new child.
             If Not BaumID_Node_NodeMesswerteOld = 0 AndAlso Not BaumID_Node_NodeMesswerteNeu = 0 Then
-                SqlConnector.RunSql("DELETE FROM KD_Baum WHERE BaumID=" & BaumID_Node_NodeMesswerteOld, True, True, 30)
-                SqlConnector.RunSql("UPDATE KD_Baum SET ParentID=" & BaumID_Node_NodeMesswerteNeu & " WHERE ParentID=" & BaumID_Node_NodeMesswerteOld, True, True, 30)
-                SqlConnector.RunSql("UPDATE KD_Meßwerte SET BaumID=" & BaumID_Node_NodeMesswerteNeu & " WHERE BaumID=" & BaumID_Node_NodeMesswerteOld, True, True, 30)
+                AdrConnect.SqlConnector.RunSql("DELETE FROM KD_Baum WHERE BaumID=" & BaumID_Node_NodeMesswerteOld, True, True, 30)
+                AdrConnect.SqlConnector.RunSql("UPDATE KD_Baum SET ParentID=" & BaumID_Node_NodeMesswerteNeu & " WHERE ParentID=" & BaumID_Node_NodeMesswerteOld, True, True, 30)
+                AdrConnect.SqlConnector.RunSql("UPDATE KD_Meßwerte SET BaumID=" & BaumID_Node_NodeMesswerteNeu & " WHERE BaumID=" & BaumID_Node_NodeMesswerteOld, True, True, 30)
             End If
 
             'Fälligkeiten-Doubletten
             Dim BaumID_Node_NodeFälligkeitOld As Integer = KD_GetDirectChildID(KD_OBJECTTYP_FAELLIGKEITEN, BaumID_NodeAdrExistOld)
             Dim BaumID_Node_NodeFälligkeitNew As Integer = KD_GetDirectChildID(KD_OBJECTTYP_FAELLIGKEITEN, BaumID_NodeAdrExistNew)
             If Not BaumID_Node_NodeFälligkeitOld = 0 AndAlso Not BaumID_Node_NodeFälligkeitNew = 0 Then
-                SqlConnector.RunSql("DELETE FROM KD_Baum WHERE BaumID=" & BaumID_Node_NodeFälligkeitOld, True, True, 30)
-                SqlConnector.RunSql("UPDATE KD_Baum SET ParentID=" & BaumID_Node_NodeFälligkeitNew & " WHERE ParentID=" & BaumID_Node_NodeFälligkeitOld, True, True, 30)
-                SqlConnector.RunSql("UPDATE KD_Meßwerte SET BaumID=" & BaumID_Node_NodeFälligkeitNew & " WHERE BaumID=" & BaumID_Node_NodeFälligkeitOld, True, True, 30)
+                AdrConnect.SqlConnector.RunSql("DELETE FROM KD_Baum WHERE BaumID=" & BaumID_Node_NodeFälligkeitOld, True, True, 30)
+                AdrConnect.SqlConnector.RunSql("UPDATE KD_Baum SET ParentID=" & BaumID_Node_NodeFälligkeitNew & " WHERE ParentID=" & BaumID_Node_NodeFälligkeitOld, True, True, 30)
+                AdrConnect.SqlConnector.RunSql("UPDATE KD_Meßwerte SET BaumID=" & BaumID_Node_NodeFälligkeitNew & " WHERE BaumID=" & BaumID_Node_NodeFälligkeitOld, True, True, 30)
             End If
 
             'Positionen-Doubletten
             Dim BaumID_Node_NodePositionenOld As Integer = KD_GetDirectChildID(KD_OBJECTTYP_POSITIONEN, BaumID_NodeAdrExistOld)
             Dim BaumID_Node_NodePositionenNew As Integer = KD_GetDirectChildID(KD_OBJECTTYP_POSITIONEN, BaumID_NodeAdrExistNew)
             If Not BaumID_Node_NodePositionenOld = 0 AndAlso Not BaumID_Node_NodePositionenNew = 0 Then
-                SqlConnector.RunSql("DELETE FROM KD_Baum WHERE BaumID=" & BaumID_Node_NodePositionenOld, True, True, 30)
-                SqlConnector.RunSql("UPDATE KD_Baum SET ParentID=" & BaumID_Node_NodePositionenNew & " WHERE ParentID=" & BaumID_Node_NodePositionenOld, True, True, 30)
-                SqlConnector.RunSql("UPDATE KD_Meßwerte SET BaumID=" & BaumID_Node_NodePositionenNew & " WHERE BaumID=" & BaumID_Node_NodePositionenOld, True, True, 30)
+                AdrConnect.SqlConnector.RunSql("DELETE FROM KD_Baum WHERE BaumID=" & BaumID_Node_NodePositionenOld, True, True, 30)
+                AdrConnect.SqlConnector.RunSql("UPDATE KD_Baum SET ParentID=" & BaumID_Node_NodePositionenNew & " WHERE ParentID=" & BaumID_Node_NodePositionenOld, True, True, 30)
+                AdrConnect.SqlConnector.RunSql("UPDATE KD_Meßwerte SET BaumID=" & BaumID_Node_NodePositionenNew & " WHERE BaumID=" & BaumID_Node_NodePositionenOld, True, True, 30)
             End If
 
             'Hyperlinks-Doubletten
@@ -1169,8 +1169,8 @@ Public Class Adresse
 
             ' Children of the old address node that had no counterpart, including a duplicate
             ' hyperlink node, move under the new node.
-            SqlConnector.RunSql("DELETE FROM KD_Baum WHERE BaumID=" & BaumID_NodeAdrExistOld, True, True, 30)
-            SqlConnector.RunSql("UPDATE KD_Baum SET ParentID=" & BaumID_NodeAdrExistNew & " WHERE ParentID=" & BaumID_NodeAdrExistOld, True, True, 30)
+            AdrConnect.SqlConnector.RunSql("DELETE FROM KD_Baum WHERE BaumID=" & BaumID_NodeAdrExistOld, True, True, 30)
+            AdrConnect.SqlConnector.RunSql("UPDATE KD_Baum SET ParentID=" & BaumID_NodeAdrExistNew & " WHERE ParentID=" & BaumID_NodeAdrExistOld, True, True, 30)
 
         End If
 

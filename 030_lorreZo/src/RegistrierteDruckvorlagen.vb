@@ -17,6 +17,8 @@ Public Class RegistrierteDruckvorlagen
         AdressenKurzBrief = 10010
         Brief = AdressenKurzBrief
         Etikett = 10013
+        ''' <summary>The working times of an employee (clsPersonalzeiten).</summary>
+        Personalzeiten = 10014
         ''' <summary>The order of the book trade; its templates are read from the form setup.</summary>
         ArtikelBestellungDruck = 102
         Bestellung = ArtikelBestellungDruck
@@ -76,6 +78,7 @@ Public Class RegistrierteDruckvorlagen
             Case DruckFormnummern.UmsatzKurz : objVorlage = New clsUmsatzKurzDruck()
             Case DruckFormnummern.AdressenKurzBrief : objVorlage = New clsBriefDruck(-1, 1, True)
             Case DruckFormnummern.Etikett : objVorlage = New clsAdressEtikettDruck()
+            Case DruckFormnummern.Personalzeiten : objVorlage = New clsPersonalzeiten(0, 0, 0, Today.AddYears(-1), Now)
             Case DruckFormnummern.KassenBelegeDruck, DruckFormnummern.KassenBelegeDruck_A4, DruckFormnummern.KassenBelegeDruck_A5, DruckFormnummern.KassenBelegeDruck_A6
                 objVorlage = New clsKassenBelegDruck(0, 0, False, CType(VorlageNr, KassenBelegeVorlage), True)
             Case DruckFormnummern.KASSENABSCHLUSS : objVorlage = New clsKassenAbschlussDruck("")

@@ -209,6 +209,11 @@ Public Class clsBaseFormAusdrucke
     ''' <param name="Druckvorlage"></param>
     ''' <param name="AnzahlKopien">0 = 1 Print, 1 = 2 Prints etc.</param>
     Public Sub Print(ByVal Druckvorlage As clsDruckvorlage, Optional ByVal AnzahlKopien As Integer = 0)
+        Print(Druckvorlage, AnzahlKopien, False)
+    End Sub
+
+    ''' <param name="DruckOptionenZeigen">True shows List &amp; Label's print options (printer, copies) first.</param>
+    Public Sub Print(ByVal Druckvorlage As clsDruckvorlage, ByVal AnzahlKopien As Integer, ByVal DruckOptionenZeigen As Boolean)
         AktDruckvorlage = Druckvorlage
         AktDruckvorlage.ConnectString = Me.ConnectString
 
@@ -228,6 +233,7 @@ Public Class clsBaseFormAusdrucke
 
 
         objLL.AutoDestination = combit.ListLabel25.LlPrintMode.Normal
+        objLL.AutoShowPrintOptions = DruckOptionenZeigen
 
         Try
             objLL.Print()

@@ -151,12 +151,12 @@ Public Class Artikel
             Case 1
                 ' The key field must be loaded first; with an empty Matchcode the search would
                 ' start from the beginning.
-                If IsStringLeer(Matchcode) Then Nachlesen()
+                If UtilString.IsStringLeer(Matchcode) Then Nachlesen()
                 ' The comparison key is built like the ORDER BY expression, Matchcode followed by
                 ' Bandnr with null as empty, e.g. "MUELLER" and "2" compare as "MUELLER2".
                 nArtikel.ArtikelIdent = UtilInt.NZ(SqlConnector.GetOneValue("SELECT TOP 1 Artikelident FROM Artikel WHERE (isnull(Matchcode,'') + isnull(Bandnr,'')) > '" & Replace(Matchcode, "'", "") & Replace(UtilString.NZ(BandNr), "'", "''") & "' ORDER BY (isnull(Matchcode,'') + isnull(Bandnr,'')) ASC"))
             Case 2
-                If IsStringLeer(Bezeichnung) Then Nachlesen()
+                If UtilString.IsStringLeer(Bezeichnung) Then Nachlesen()
                 nArtikel.ArtikelIdent = UtilInt.NZ(SqlConnector.GetOneValue("SELECT TOP 1 Artikelident FROM Artikel WHERE Bezeichnung > '" & Replace(Bezeichnung, "'", "''") & "' ORDER BY Bezeichnung ASC "))
         End Select
         ' When no following article is found, navigation wraps around to the article with the
@@ -180,10 +180,10 @@ Public Class Artikel
                 ' nach Artikelnummer 
                 nArtikel.ArtikelIdent = UtilInt.NZ(SqlConnector.GetOneValue("SELECT Max(Artikelident) As Artikelident FROM Artikel WHERE ArtikelIdent < " & ArtikelIdent))
             Case 1
-                If IsStringLeer(Matchcode) Then Nachlesen()
+                If UtilString.IsStringLeer(Matchcode) Then Nachlesen()
                 nArtikel.ArtikelIdent = UtilInt.NZ(SqlConnector.GetOneValue("SELECT Top 1 Artikelident FROM Artikel WHERE (isnull(Matchcode,'') + isnull(Bandnr,'')) < '" & Replace(Matchcode, "'", "") & Replace(UtilString.NZ(BandNr), "'", "''") & "' ORDER BY (isnull(Matchcode,'') + isnull(Bandnr,'')) DESC"))
             Case 2
-                If IsStringLeer(Bezeichnung) Then Nachlesen()
+                If UtilString.IsStringLeer(Bezeichnung) Then Nachlesen()
                 nArtikel.ArtikelIdent = UtilInt.NZ(SqlConnector.GetOneValue("SELECT TOP 1 Artikelident FROM Artikel WHERE Bezeichnung < '" & Replace(Bezeichnung, "'", " ") & "' ORDER BY Bezeichnung DESC "))
         End Select
         ' When no preceding article is found, navigation wraps around to the article with the
@@ -217,12 +217,12 @@ Public Class Artikel
             ' quantity, e.g. 9.99 × 3 = 29.97; if that quantity is empty, FeldMenge2 is used, and
             ' a row with neither quantity adds nothing.
             For Each RowAct As DataGridViewRow In grd.SelectedRows
-                If IsStringLeer(FeldMenge) Then
+                If UtilString.IsStringLeer(FeldMenge) Then
                     nSumme += UtilDouble.NZ(RowAct.Cells(Feld).Value, 0)
                 Else
-                    If Not NumLeer(RowAct.Cells(FeldMenge).Value) Then
+                    If Not UtilDouble.NumLeer(RowAct.Cells(FeldMenge).Value) Then
                         nSumme += UtilDouble.NZ(RowAct.Cells(Feld).Value) * UtilDouble.NZ(RowAct.Cells(FeldMenge).Value, 0)
-                    ElseIf Not IsStringLeer(FeldMenge2) AndAlso Not NumLeer(RowAct.Cells(FeldMenge2).Value) Then
+                    ElseIf Not UtilString.IsStringLeer(FeldMenge2) AndAlso Not UtilDouble.NumLeer(RowAct.Cells(FeldMenge2).Value) Then
                         nSumme += UtilDouble.NZ(RowAct.Cells(Feld).Value) * UtilDouble.NZ(RowAct.Cells(FeldMenge2).Value, 0)
                     End If
                 End If
@@ -290,7 +290,7 @@ Public Class Artikel
         End If
 
         ' Business Welt
-        ArtikelKopieren(ArtikelToCopy.ArtikelIdent, Me, AuswahlOption)
+        ArtikelConnect.ArtikelKopieren(ArtikelToCopy.ArtikelIdent, Me, AuswahlOption)
 
         ' Artikeleigenschaften separat kopieren
         If AuswahlOption.CopyArtikelImportBlockierungen And Artikelnummer <> "" Then
@@ -355,7 +355,7 @@ Public Class Artikel
         ' A running Access instance is used directly; errors from the Access procedure are
         ' ignored.
         If isAccessAktiv() Then
-            ActivateAccess()
+            ArtikelConnect.ActivateAccess()
             Try
                 Quatero.Basis.App.AccessApplication.Run("ArtikelEtikettDirektDrucken", ArtikelIdent)
             Catch ex As Exception
@@ -410,7 +410,7 @@ Public Class Artikel
     End Sub
     Public Sub SofortAnfrageAufrufen(ByVal Lieferant As SofortAbfrageBei)
         If isAccessAktiv() Then
-            ActivateAccess()
+            ArtikelConnect.ActivateAccess()
             Try
                 ' Lieferant is passed as its numeric enum value, 1 to 4.
                 Quatero.Basis.App.AccessApplication.Run("COM_SofortanfrageAufrufen", Lieferant, ArtikelIdent)

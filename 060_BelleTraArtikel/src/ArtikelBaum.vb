@@ -89,7 +89,7 @@ Public Class ArtikelBaum
 
         m_ArtikelMain = nArtikelMain
         m_Baum = nArtikelMain.trvNavigation
-        m_ProgrammModulModus = ProgrammModus.ProgrammModulModus
+        m_ProgrammModulModus = Quatero.Basis.App.ProgrammModus.ProgrammModulModus
 
         LoadVorgabewerte()
 
@@ -97,7 +97,7 @@ Public Class ArtikelBaum
             m_Baum.ImageList = New ImageList
             ' The list created on the line above is replaced right away. The "Artikel" image below
             ' is added to the list returned by Bilder.ImageListMenueImage.
-            m_Baum.ImageList = Bilder.ImageListMenueImage
+            m_Baum.ImageList = Quatero.Basis.App.Bilder.ImageListMenueImage
 
             ' CheckForIllegalCrossThreadCalls is a process-wide static. It is switched back on
             ' right after the single Add, so only that call runs without the check.
@@ -163,7 +163,7 @@ Public Class ArtikelBaum
         m_SuchFelderOption = ArtikelSuchFelderOption.Standartsatz_Artikelnummer
 
 
-        Dim strArtikelnummer As String = UtilString.NZ(SqlConnector.DLookUp("ArtikelNummer", "Artikel", ("ArtikelIdent=" & UtilString.NZ(SuchBegriff))))
+        Dim strArtikelnummer As String = Quatero.Basis.Datentypen.UtilString.NZ(SqlConnector.DLookUp("ArtikelNummer", "Artikel", ("ArtikelIdent=" & Quatero.Basis.Datentypen.UtilString.NZ(SuchBegriff))))
         SucheStarten(strArtikelnummer)
     End Sub
     Public Sub SucheStarten(ByVal SuchBegriff As String)
@@ -175,7 +175,7 @@ Public Class ArtikelBaum
             GC.Collect()
             m_ArtikelMain.Cursor = Cursors.WaitCursor
 
-            Dim aArtikelBaumTable As ArtikelBaumCollection = DatenSucheBaumResultArtikelObjects(SuchBegriff, m_SuchFelderOption)
+            Dim aArtikelBaumTable As ArtikelBaumCollection = ArtikelConnect.DatenSucheBaumResultArtikelObjects(SuchBegriff, m_SuchFelderOption)
             ' The multi-selection dialog opens only when tree results are switched off, and only
             ' when there are either several hits or no hit for a term that differs from the
             ' previous dialog term. Example: "abc" with 0 hits opens the dialog. Searching "abc"
@@ -194,11 +194,11 @@ Public Class ArtikelBaum
                     ' The search box is cleared only when the dialog returned at least one
                     ' article. A cancelled dialog keeps the term.
                     m_ArtikelMain.txtSucheBegriff.Text = ""
-                    If aArtikelTable.Count = 1 AndAlso Not UtilString.IsStringLeer(aArtikelTable(0).Artikelnummer) Then
+                    If aArtikelTable.Count = 1 AndAlso Not Quatero.Basis.Datentypen.UtilString.IsStringLeer(aArtikelTable(0).Artikelnummer) Then
                         ' A single picked article is searched again by its number with the tree
                         ' field set. The result is accepted only if exactly that article comes
                         ' back. Otherwise a one-entry list is built from its ident.
-                        Dim tmparray As ArtikelBaumCollection = DatenSucheBaumResultArtikelObjects(aArtikelTable(0).Artikelnummer, ArtikelSuchFelderOption.Baumsuche)
+                        Dim tmparray As ArtikelBaumCollection = ArtikelConnect.DatenSucheBaumResultArtikelObjects(aArtikelTable(0).Artikelnummer, ArtikelSuchFelderOption.Baumsuche)
                         If tmparray.Count = 1 AndAlso aArtikelTable(0).ArtikelIdent = tmparray(0).ArtikelIdent Then
                             aArtikelBaumTable = tmparray
                         Else
@@ -231,7 +231,7 @@ Public Class ArtikelBaum
                     Dim tmpListe As New PopUpLetzteAufrufe(RegistrySection.Benutzeroberfläche, LAS_ARTIKEL_KEY)
                     ' The first hit's ident goes into the recent-articles list under
                     ' LAS_ARTIKEL_KEY.
-                    tmpListe.AddElement(UtilString.NZ(aArtikelBaumTable(0).ArtikelIdent))
+                    tmpListe.AddElement(Quatero.Basis.Datentypen.UtilString.NZ(aArtikelBaumTable(0).ArtikelIdent))
 
                 End If
 
@@ -371,7 +371,7 @@ Public Class ArtikelBaum
                                                           ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles m_BackgroundWorkerBaum.RunWorkerCompleted
 
         If Not e.Error Is Nothing Then
-            Logging.Exception(Logging.LibrasModul.Artikel, e.Error)
+            Belletra.Basis.Logging.Exception(Belletra.Basis.Logging.LibrasModul.ArtikelStamm, e.Error)
             Return
 
         End If
@@ -577,7 +577,7 @@ Public Class ArtikelBaum
             If m_ArtikelBaumEingenschaftenAnsicht = ArtikelBaumEingenschaftenAnsicht.NurAktiveArtikelEigenschaften Then
 
                 ' The Light edition gets a reduced set of sub nodes.
-                If GlobalVar.LiBraSRegistierung.Light Then
+                If Belletra.Basis.Variables.GlobalVar.LiBraSRegistierung.Light Then
                     'Kassenbelege
                     m_Baum.Invoke(New TreeViewAddSubNode(AddressOf AddSubNodeToBaum), New Object() {CStr(Satz.ArtikelIdent), _
                                                    CStr(Satz.ArtikelIdent) & "_Kassenbelege", _
@@ -611,7 +611,7 @@ Public Class ArtikelBaum
 
                 Else
                     'Abo/Fortsetzung
-                    If (GlobalVar.LiBraSRegistierung.Aboverwaltung OrElse System.Diagnostics.Debugger.IsAttached) OrElse Satz.isAboArtikel Then
+                    If (Belletra.Basis.Variables.GlobalVar.LiBraSRegistierung.Aboverwaltung OrElse System.Diagnostics.Debugger.IsAttached) OrElse Satz.isAboArtikel Then
                         m_Baum.Invoke(New TreeViewAddSubNode(AddressOf AddSubNodeToBaum), New Object() {CStr(Satz.ArtikelIdent), _
                                                        CStr(Satz.ArtikelIdent) & "_AboFortsetzung", _
                                                        "Abo/Fortsetzung" & Satz.GetAboFortsetzungAnzahlNodeText, _
@@ -786,7 +786,7 @@ Public Class ArtikelBaum
                                                    New ArtikelBaumTag(Satz.ArtikelIdent, "Verpackung")})
 
                     'Abo-EKStaffelrabatte
-                    If (Not GlobalVar.LiBraSRegistierung.isBuchProg) Or System.Diagnostics.Debugger.IsAttached Then
+                    If (Not Belletra.Basis.Variables.GlobalVar.LiBraSRegistierung.isBuchProg) Or System.Diagnostics.Debugger.IsAttached Then
                         m_Baum.Invoke(New TreeViewAddSubNode(AddressOf AddSubNodeToBaum), New Object() {CStr(Satz.ArtikelIdent), _
                                                    CStr(Satz.ArtikelIdent) & "_EKStaffelRabatte", _
                                                    "EK Staffel Rabatte", _
@@ -796,7 +796,7 @@ Public Class ArtikelBaum
                     End If
                 End If
             Else
-                If Not GlobalVar.LiBraSRegistierung.Light Then
+                If Not Belletra.Basis.Variables.GlobalVar.LiBraSRegistierung.Light Then
                     'Reservierungen
                     m_Baum.Invoke(New TreeViewAddSubNode(AddressOf AddSubNodeToBaum), New Object() {CStr(Satz.ArtikelIdent), _
                                                    CStr(Satz.ArtikelIdent) & "_Reservierung", _
@@ -821,7 +821,7 @@ Public Class ArtikelBaum
                                                "Eigenschaften", _
                                                "Eigenschaften", _
                                                New ArtikelBaumTag(Satz.ArtikelIdent, "Eigenschaften")})
-                If Not GlobalVar.LiBraSRegistierung.Light Then
+                If Not Belletra.Basis.Variables.GlobalVar.LiBraSRegistierung.Light Then
                     'Filialbestände
                     m_Baum.Invoke(New TreeViewAddSubNode(AddressOf AddSubNodeToBaum), New Object() {CStr(Satz.ArtikelIdent), _
                                                CStr(Satz.ArtikelIdent) & "_Filialbestände", _
@@ -851,7 +851,7 @@ Public Class ArtikelBaum
             End If
 
             'Abmessungen
-            If Not GlobalVar.LiBraSRegistierung.Light Then
+            If Not Belletra.Basis.Variables.GlobalVar.LiBraSRegistierung.Light Then
                 m_Baum.Invoke(New TreeViewAddSubNode(AddressOf AddSubNodeToBaum), New Object() {CStr(Satz.ArtikelIdent), _
                                                CStr(Satz.ArtikelIdent) & "_Abmessungen", _
                                                "Abmessungen", _
@@ -923,7 +923,7 @@ Public Class ArtikelBaum
         'Grunddaten
         Node0.Nodes.Add(CStr(Nummer) & "_Grunddaten", "Grunddaten", strIcon, strIcon)
 
-        If GlobalVar.LiBraSRegistierung.Light Then
+        If Belletra.Basis.Variables.GlobalVar.LiBraSRegistierung.Light Then
             'Details
             Node0.Nodes.Add(CStr(Nummer) & "_Details", "Details", strIcon, strIcon)
             'Bundle
@@ -2048,7 +2048,7 @@ Public Class ArtikelBaum
         Dim NodeParts As String() = NodeName.Split("_"c)
         If NodeParts.Count > 1 Then
             Info.ArtikelIdent = UtilInt.NZ(NodeParts(0))
-            Info.NodeName = UtilString.NZ(NodeParts(1))
+            Info.NodeName = Quatero.Basis.Datentypen.UtilString.NZ(NodeParts(1))
         Else
             If IsNumeric(NodeName) Then Info.ArtikelIdent = UtilInt.NZ(NodeName)
         End If
@@ -2199,12 +2199,12 @@ Public Class ArtikelBaum
         If Allgemein.ArtikelConnect.isAccessAktiv() Then
             Try
                 AccessApplication.Run("ActivateAccess")
-                AccessApplication.Run("ShowResevierungenZu", UtilString.NZ(m_selArtikel.ArtikelIdent), 0)
+                AccessApplication.Run("ShowResevierungenZu", Quatero.Basis.Datentypen.UtilString.NZ(m_selArtikel.ArtikelIdent), 0)
             Catch ex As Exception
             End Try
         Else
             Dim tmpAccessAufruf As New EvrovanWpfAccessAufruf
-            tmpAccessAufruf.RunFunctionWithArgs("ShowResevierungenZu", UtilString.NZ(m_selArtikel.ArtikelIdent), 0, _
+            tmpAccessAufruf.RunFunctionWithArgs("ShowResevierungenZu", Quatero.Basis.Datentypen.UtilString.NZ(m_selArtikel.ArtikelIdent), 0, _
                                                 "╚", "╚", "╚", "╚", "╚", "╚", "╚", _
                                                 "╚", "╚", "╚", "╚", "╚", "╚", "╚", _
                                                 "╚", "╚", "╚", "╚", "╚", "╚", "╚", _

@@ -152,10 +152,10 @@ Public Class ArtikelBestellen
 
 
         'Bestellungen erzeugen
-        Dim daAdressenLieferanten As New Belletra.Basis.tblAdressenTableAdapters.AdressenTableAdapter()
+        Dim daAdressenLieferanten As New LiBraS.Artikel.Datenzugriff.tblAdressenTableAdapters.AdressenTableAdapter()
         ' All suppliers are loaded once and filtered for each position, so there is no query per
         ' row.
-        Dim tblAdressenLieferanten As Belletra.Basis.tblAdressen.AdressenDataTable = daAdressenLieferanten.GetDataLieferanten()
+        Dim tblAdressenLieferanten As LiBraS.Artikel.Datenzugriff.tblAdressen.AdressenDataTable = daAdressenLieferanten.GetDataLieferanten()
 
         For Each FilialBestellPos As BestellvorschlagPosition In BestellPositionen
             If FilialBestellPos.Bestellmenge > 0 Then
@@ -212,7 +212,7 @@ Public Class ArtikelBestellen
             Else
                 'versuchen wir ggf. den HauptLieferanten Vorzugeben
                 Try
-                    Dim tLieferantNr As Long = Quatero.Basis.Datentypen.UtilLong.NZ(Quatero.Basis.Datenbank.SQLConnect.GetOneValue($"SELECT LieferantNr FROM [Artikel Einkauf] WHERE (HauptLieferant=-1) AND Artikelident={Artikelident}", False), 0)
+                    Dim tLieferantNr As Long = Quatero.Basis.Datentypen.UtilLong.NZ(Quatero.Basis.Datenbank.SQLConnect.GetOneValue($"SELECT LieferantNr FROM [Artikel Einkauf] WHERE (HauptLieferant=-1) AND Artikelident={Artikelident}"), 0)
                     If tLieferantNr > 0 Then
                         .LieferantNr = tLieferantNr
                     Else
@@ -241,7 +241,7 @@ Public Class ArtikelBestellen
             ' These options come from the LieferantNr parameter, not from the main supplier chosen
             ' above. They overwrite the VersandArt, Adressat and VerlagBest values set earlier.
             If BestellOptionenVonLieferantNeuÜbernehmen Then
-                Dim tblAdr As DataTable = Quatero.Basis.Datenbank.SQLConnect.GetData($"SELECT VersandArt,BAG,Versandbedingung,Bestell_Verlagsauslieferung,Vormerken  FROM Adressen WHERE Gruppe={CType(Adressen.AdrGruppe.Lieferanten, Integer)} AND Nummer={LieferantNr}", False)
+                Dim tblAdr As DataTable = Quatero.Basis.Datenbank.SQLConnect.GetData($"SELECT VersandArt,BAG,Versandbedingung,Bestell_Verlagsauslieferung,Vormerken  FROM Adressen WHERE Gruppe={CType(BelleTra.Adressen.Allgemein.AdrGruppe.Lieferant, Integer)} AND Nummer={LieferantNr}", False)
                 If tblAdr.Rows.Count > 0 Then
                     Dim oVsArt = tblAdr.Rows(0)("VersandArt")
                     Dim oAdrVorgabe = tblAdr.Rows(0)("BAG")

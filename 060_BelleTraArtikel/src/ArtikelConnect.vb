@@ -105,28 +105,28 @@ Public Class ArtikelConnect
     Public Shared Function DatenSucheBaum(ByVal SuchBegriff As String, ByVal SuchFelderOption As ArtikelSuchFelderOption) As DataTable
 
         Dim SQLCommand As SqlCommand = SqlConnector.CreateSqlCommand
-        Dim strWhichKey As WhichKeyType
+        Dim strWhichKey As LiBraSBiblio.WhichKeyType
 
         ' Dashes are ignored only to classify the term; an ISBN or EAN typed with dashes is still
         ' recognised, any other term keeps its dashes.
         Select Case WhichKey(SuchBegriff.Replace("-", ""), False)
 
-            Case WhichKeyType.ISBN10, WhichKeyType.ISBN13, WhichKeyType.ean
+            Case LiBraSBiblio.WhichKeyType.ISBN, LiBraSBiblio.WhichKeyType.ISBN13, LiBraSBiblio.WhichKeyType.ean
                 strWhichKey = WhichKey(SuchBegriff.Replace("-", ""), False)
             Case Else
                 strWhichKey = WhichKey(SuchBegriff, False)
         End Select
         Select Case strWhichKey
 
-            Case WhichKeyType.ISBN10
+            Case LiBraSBiblio.WhichKeyType.ISBN
 
                 ' An ISBN-10 is searched as its EAN only when the converted value is itself
                 ' classified as an EAN; otherwise the term stays as typed.
-                If WhichKey(ISBN_to_EAN(SuchBegriff), False) = WhichKeyType.ean Then
+                If WhichKey(ISBN_to_EAN(SuchBegriff), False) = LiBraSBiblio.WhichKeyType.ean Then
                     SuchBegriff = ISBN_to_EAN(SuchBegriff)
                 End If
 
-            Case WhichKeyType.ISBN13, WhichKeyType.ean
+            Case LiBraSBiblio.WhichKeyType.ISBN13, LiBraSBiblio.WhichKeyType.ean
                 If SuchBegriff.Contains("-") Then
                     SuchBegriff = SuchBegriff.Replace("-", "")
                 End If
@@ -135,7 +135,7 @@ Public Class ArtikelConnect
 
         ' All three elements are read below, so the split must always return at least three
         ' entries.
-        Dim strSucheBegriffArr() As String = SplittSuchbegriff(SuchBegriff)
+        Dim strSucheBegriffArr() As String = BelleTra.Adressen.Allgemein.AdrConnect.SplittSuchbegriff(SuchBegriff)
 
         ' A single leading "%" is dropped from terms longer than two characters, e.g. "%abc"
         ' becomes "abc" while "%a" stays as it is.
@@ -178,7 +178,7 @@ Public Class ArtikelConnect
                 ' The online lookup is tried only for ISBN or EAN terms and only once; the search
                 ' is repeated only when the lookup reports success.
                 Select Case WhichKey(SuchBegriff, False)
-                    Case WhichKeyType.ISBN10, WhichKeyType.ISBN13, WhichKeyType.ean
+                    Case LiBraSBiblio.WhichKeyType.ISBN, LiBraSBiblio.WhichKeyType.ISBN13, LiBraSBiblio.WhichKeyType.ean
                         If GlobalVar.OnlineSuche.SEARCH_ISBN(SuchBegriff, False, False, False, False) Then
                             data = DatenSucheBaum(SuchBegriff, SuchFelderOption)
                         End If
@@ -408,7 +408,7 @@ Public Class ArtikelConnect
     End Function
 
     Private Shared Sub ShowArtikelOnArtikel_MessageLoop(frmArtikelMain As ArtikelMain, ArtikelNummer As Long, DestBestVorgangNr As String)
-        Logging.Info(Logging.LibrasModul.Artikel, "Call ShowArtikelOnArtikel_MessageLoop")
+        Logging.Info(Logging.LibrasModul.ArtikelStamm, "Call ShowArtikelOnArtikel_MessageLoop")
         frmArtikelMain.ShowArtikel(New Artikel(ArtikelNummer))
         SetBestVorgangNr(frmArtikelMain, DestBestVorgangNr)
 
@@ -441,6 +441,16 @@ Public Class ArtikelConnect
 
     Private Shared Sub ShowArtikelDetailOnArtikel_MessageLoop(frmArtikelMain As ArtikelMain, nArtikel As Artikel, nArtikelCollectionOpt As ArtikelDetail, Params() As Object)
         frmArtikelMain.ShowArtikel(nArtikel, nArtikelCollectionOpt, Params)
+    End Sub
+
+    ''' <summary>Brings the running Access front end to the front; errors are ignored.</summary>
+    Public Shared Sub ActivateAccess()
+        If isAccessAktiv() Then
+            Try
+                Quatero.Basis.App.AccessApplication.Run("ActivateAccess")
+            Catch ex As Exception
+            End Try
+        End If
     End Sub
 
 #Region "Delegates"

@@ -119,7 +119,7 @@ Partial Class ArtikelDetailsAbos
         Me.splitRechnungen.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.splitRechnungen.EvrovanSCPanel2MinSize = 25
         Me.splitRechnungen.EvrovanSCSplitterRegistryKey = "ADR_Details_Abo_Splitter"
-        Me.splitRechnungen.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.Yes_Common
+        Me.splitRechnungen.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.splitRechnungen.EvrovanSplitterLineEnabled = True
         '
         'btnEnabledStatus
@@ -187,7 +187,7 @@ Partial Class ArtikelDetailsAbos
         Me.grdAbos.EvrovanDGVDefaultColumns.Add(EDITABOS_13)
         Me.grdAbos.EvrovanDGVEditColumns = Nothing
         Me.grdAbos.EvrovanDGVRegistryKey = "ADR_Details_Abo_KopfDaten1"
-        Me.grdAbos.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Yes_Common
+        Me.grdAbos.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         '
         'bNavAbo
         '
@@ -355,7 +355,7 @@ Partial Class ArtikelDetailsAbos
         Me.grdPositionen.EvrovanDGVDefaultColumns.Add(EDITABOS_POSITIONEN_21)
         Me.grdPositionen.EvrovanDGVEditColumns = Nothing
         Me.grdPositionen.EvrovanDGVRegistryKey = "ADR_Details_Abo_PosDaten1"
-        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Yes_Common
+        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         '
         'bNavPositionen
         '

@@ -195,7 +195,7 @@ Public Class ArtikelDetailsAbos
 
             ' The hidden btnEnabledStatus only carries the enabled state for this menu item.
             aboPopup.AddItem("Öffnen", "Öffnen", AddressOf popUp_Oeffnen_Click, btnEnabledStatus.Enabled)
-            aboPopup.AddItem(btnEnabledStatus.Enabled)
+            aboPopup.AddItemSeperator()
 
             Try
                 ' A cell with no value throws on ToString; the standard items are then left out

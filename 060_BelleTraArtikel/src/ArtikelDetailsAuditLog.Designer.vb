@@ -160,7 +160,7 @@ Partial Class ArtikelDetailsAuditLog
         Me.grdAuditLog.EvrovanDGVColsNotInvisible = Nothing
         Me.grdAuditLog.EvrovanDGVEditColumns = Nothing
         Me.grdAuditLog.EvrovanDGVRegistryKey = "ArtikelDetailsAuditLog_grdAuditLog"
-        Me.grdAuditLog.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Keine
+        Me.grdAuditLog.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdAuditLog.EvrovanDGVShowColumnsMenue = False
         Me.grdAuditLog.EvrovanEnableSystemContextMenu = False
         '

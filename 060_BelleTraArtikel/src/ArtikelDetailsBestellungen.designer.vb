@@ -429,7 +429,7 @@ Partial Class ArtikelDetailsBestellungen
         Me.grdBestellungen.EvrovanDGVColsNotInvisible = Nothing
         Me.grdBestellungen.EvrovanDGVEditColumns = Nothing
         Me.grdBestellungen.EvrovanDGVRegistryKey = "ArtikelDetailsBestellungen_grdBestellungen"
-        Me.grdBestellungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.KeepColWidth_Arrang
+        Me.grdBestellungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.grdBestellungen.EvrovanEnableSystemContextMenu = False
         '
         'Lieferant

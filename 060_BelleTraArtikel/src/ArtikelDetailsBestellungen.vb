@@ -650,7 +650,7 @@ Public Class ArtikelDetailsBestellungen
             ' An empty cell can hold Value Nothing, and ToString then throws. The menu is then
             ' shown without the standard items.
             Try
-                clsUtils.addPopUpStandardItems(Menue, grdBestellungen.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString)
+                Belletra.Basis.clsUtils.addPopUpStandardItems(Menue, grdBestellungen.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString)
             Catch ex As Exception
 
             End Try
@@ -724,7 +724,7 @@ Public Class ArtikelDetailsBestellungen
             ' The .NET order book is used when enabled. Otherwise Access is used, either the
             ' running instance or a call through BelletraWpfAccessAufruf; errors on the Access
             ' path are swallowed.
-            If GlobalVar.DotNetAktiv_Bestellbuch Then
+            If Belletra.Basis.Variables.GlobalVar.DotNetAktiv_Bestellbuch Then
                 Using accAufruf As New Belletra.Bestellbuch.Access.InteropStart()
                     accAufruf.Init(Registry.RegistryStr.RegistryFirma)
                     accAufruf.OpenBestellbuchViaVorgangNr(lngVorgang)
@@ -848,7 +848,7 @@ Public Class ArtikelDetailsBestellungen
                 ' Reloads so the grids, the totals and the edit fields show the saved values.
                 grdBestSetzen()
             Catch ex As Exception
-                Logging.Anlegen("Artikel - Bestellung bearbeiten Fehler - " & ex.Message, Logging.LibrasModul.Artikel, Logging.Wichtigkeit.Hoch, Logging.LogEintragDebugLevel.Normal)
+                Logging.Anlegen("Artikel - Bestellung bearbeiten Fehler - " & ex.Message, Logging.LibrasModul.ArtikelStamm, Logging.Wichtigkeit.Warnung, Logging.LogEintragDebugLevel.Normal)
                 MsgBox("Fehler beim speichern der Informationen.")
             End Try
         End If

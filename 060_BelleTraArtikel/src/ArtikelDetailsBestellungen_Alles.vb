@@ -507,7 +507,7 @@ Public Class ArtikelDetailsBestellungen_Alles
             Try
                 ' An empty cell's Value can be Nothing. ToString then throws, and the standard
                 ' items are skipped while the popup stays open.
-                Basis.clsUtils.addPopUpStandardItems(nPopup, grdBestellungen.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString)
+                Belletra.Basis.clsUtils.addPopUpStandardItems(nPopup, grdBestellungen.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString)
             Catch ex As Exception
 
             End Try
@@ -673,7 +673,7 @@ Public Class ArtikelDetailsBestellungen_Alles
                 Call grdBestSetzen()
 
             Catch ex As Exception
-                Basis.Logging.Anlegen("Artikel - Bestellung bearbeiten Fehler - " & ex.Message, Basis.Logging.LibrasModul.Artikel, Basis.Logging.Wichtigkeit.Error, Basis.Logging.LogEintragDebugLevel.Warning)
+                Basis.Logging.Anlegen("Artikel - Bestellung bearbeiten Fehler - " & ex.Message, Basis.Logging.LibrasModul.ArtikelStamm, Basis.Logging.Wichtigkeit.Warnung, Basis.Logging.LogEintragDebugLevel.Normal)
                 MsgBox("Fehler beim speichern der Informationen.")
             End Try
         End If

@@ -191,7 +191,7 @@ Partial Class ArtikelDetailsBundle
         Me.grdBundle.EvrovanDGVColsNotInvisible = Nothing
         Me.grdBundle.EvrovanDGVEditColumns = Nothing
         Me.grdBundle.EvrovanDGVRegistryKey = "ArtikelDetailsBundle_grdBundle"
-        Me.grdBundle.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.RegEntry
+        Me.grdBundle.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdBundle.EvrovanDGVShowColumnsMenue = False
         Me.grdBundle.EvrovanEnableSystemContextMenu = False
         '

@@ -3,8 +3,6 @@ Partial Public Class ArtikelDetailsHauptdaten
     Implements IArtikelDetailForm
 
 
-    Private Property OldVK As Double
-    Private Property VKManuellgesetzt As Boolean
 
 
     Public Sub New(ByVal nArtikel As Artikel,
@@ -206,7 +204,7 @@ Partial Public Class ArtikelDetailsHauptdaten
         ' The rate factor is shown as a whole percent, for example 0.19 * 100 = 19.
         Me.cmb_MWST.Items.Add(CInt(BelleTra.Artikel.Allgemein.ArtikelBase.GetMwstFaktor(BelleTra.Artikel.Allgemein.ArtikelBase.TypMwstArt.VOLL) * 100))
         Me.cmb_MWST.Items.Add(CInt(BelleTra.Artikel.Allgemein.ArtikelBase.GetMwstFaktor(BelleTra.Artikel.Allgemein.ArtikelBase.TypMwstArt.HALB) * 100))
-        Me.cmb_MWST.Items.Add(BelleTra.Artikel.Allgemein.ArtikelBase.GetMwstFaktor(BelleTra.Artikel.Allgemein.ArtikelBase.TypMwstArt.NULL))
+        Me.cmb_MWST.Items.Add(BelleTra.Artikel.Allgemein.ArtikelBase.GetMwstFaktor(BelleTra.Artikel.Allgemein.ArtikelBase.TypMwstArt.ohne))
 
         Me.txt_BestandAnzeige.ReadOnly = True
 

@@ -182,7 +182,7 @@ Partial Class ArtikelDetailsKasse
         Me.grdKassenbelege.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn58)
         Me.grdKassenbelege.EvrovanDGVEditColumns = Nothing
         Me.grdKassenbelege.EvrovanDGVRegistryKey = "ArtikelDetailsKasse_grdKassenbelege"
-        Me.grdKassenbelege.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Default
+        Me.grdKassenbelege.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdKassenbelege.EvrovanDGVShowColumnsMenue = False
         Me.grdKassenbelege.EvrovanEnableSystemContextMenu = False
         '

@@ -111,7 +111,7 @@ Public Class ArtikelDetailsKasse
             Dim BelegArt As Integer = CInt(Quatero.Basis.Datentypen.UtilString.NZ(Quatero.Basis.Datenbank.SQLConnect.DLookUp("BelegArt", "KassenBelege", "BelegNr=" & m_BelegNr), 0))
             Dim nRechnung As Boolean = (BelegArt = 3)
             Dim nRID As Integer = m_KassenNr
-            Select Case EvrovanMsgBox.Show("Soll der Kassenbeleg als Vorschau angezeigt werden?", EvrovanMsgBoxStyle.PictureInformation + EvrovanMsgBoxStyle.Button_Ja + EvrovanMsgBoxStyle.Button_Nein,
+            Select Case EvrovanMsgBox.Show("Soll der Kassenbeleg als Vorschau angezeigt werden?", EvrovanMsgBoxStyle.PictureInformation + EvrovanMsgBoxStyle.ButtonYesNoCustum,
                                     "Vorschau anzeigen", "Kassenbeleg drucken", "Beleg nachdrucken")
                 Case EvrovanMsgBoxResult.EvrovanYes
                     nVorschau = True

@@ -146,7 +146,7 @@ Partial Class ArtikelDetailsLagerBuchungen
         Me.grdLagerBuchungen.EvrovanDGVColsNotInvisible = Nothing
         Me.grdLagerBuchungen.EvrovanDGVEditColumns = Nothing
         Me.grdLagerBuchungen.EvrovanDGVRegistryKey = "ArtikelDetailsLagerBuchungen"
-        Me.grdLagerBuchungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.ControlOptions Or Quatero.Controls.EvrovanDataGridViewSaveOption.SpaltenSortierungMitSpeichern
+        Me.grdLagerBuchungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdLagerBuchungen.EvrovanEnableSystemContextMenu = False
         '
         'Datum

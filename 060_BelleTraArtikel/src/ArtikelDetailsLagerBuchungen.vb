@@ -134,7 +134,7 @@ Public Class ArtikelDetailsLagerBuchungen
 
                 grdLagerBuchungen.ReadOnly = True
 
-                grdLagerBuchungen.EvrovanDGVSaveOption = EvrovanDataGridViewSaveOption.SpaltenSortierungMitSpeichern Or EvrovanDataGridViewSaveOption.ControlOptions
+                grdLagerBuchungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
                 grdLagerBuchungen.EvrovanDGVRegistryKey = "ArtikelDetailsLagerBuchungen"
 
                 grdLagerBuchungen.LoadOptions()

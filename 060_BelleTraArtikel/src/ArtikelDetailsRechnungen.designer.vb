@@ -183,7 +183,7 @@ Partial Class ArtikelDetailsRechnungen
         Me.grdRechnungen.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn6)
         Me.grdRechnungen.EvrovanDGVEditColumns = Nothing
         Me.grdRechnungen.EvrovanDGVRegistryKey = "ArtikelDetailsRechnungen_grdRechnungen_1"
-        Me.grdRechnungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.BreitePosition
+        Me.grdRechnungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.grdRechnungen.EvrovanEnableSystemContextMenu = False
         '
         'grpOptionen

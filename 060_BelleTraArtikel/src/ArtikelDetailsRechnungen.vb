@@ -362,7 +362,7 @@ Public Class ArtikelDetailsRechnungen
             Dim neMenu As Quatero.Basis.Forms.PopUp = New Quatero.Basis.Forms.PopUp(grdRechnungen)
 
             Try
-                Basis.clsUtils.addPopUpStandardItems(neMenu, grdRechnungen.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString)
+                Belletra.Basis.clsUtils.addPopUpStandardItems(neMenu, grdRechnungen.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString)
             Catch ex As Exception
 
             End Try

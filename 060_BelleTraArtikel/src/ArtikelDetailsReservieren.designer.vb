@@ -996,7 +996,7 @@ Partial Class ArtikelDetailsReservieren
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KompletteSpeicherung
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPrev.EvrovanClickOnEnter = False
         Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
@@ -1021,7 +1021,7 @@ Partial Class ArtikelDetailsReservieren
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KompletteSpeicherung
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnNext.EvrovanClickOnEnter = False
         Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '

@@ -56,15 +56,15 @@ Public Class ArtikelDetailsReservieren
             ' RowIndex is -1 for header cells, so headers keep their default style.
             If e.RowIndex >= 0 AndAlso grd IsNot Nothing AndAlso grd.ColumnCount > 0 AndAlso grd.RowCount > 0 Then
 
-                If Not NumLeer(grd("Zugewiesen", e.RowIndex).Value) AndAlso _
-                   NumLeer(grd("MengeBestellt", e.RowIndex).Value) Then
+                If Not UtilDouble.NumLeer(grd("Zugewiesen", e.RowIndex).Value) AndAlso _
+                   UtilDouble.NumLeer(grd("MengeBestellt", e.RowIndex).Value) Then
                     e.CellStyle.BackColor = ColorTranslator.FromWin32(RGB(191, 242, 200))
                     e.CellStyle.SelectionBackColor = Color.MediumSeaGreen
-                ElseIf NumLeer(grd("Zugewiesen", e.RowIndex).Value) AndAlso _
-                       Not NumLeer(grd("MengeBestellt", e.RowIndex).Value) Then
+                ElseIf UtilDouble.NumLeer(grd("Zugewiesen", e.RowIndex).Value) AndAlso _
+                       Not UtilDouble.NumLeer(grd("MengeBestellt", e.RowIndex).Value) Then
                     e.CellStyle.BackColor = ColorTranslator.FromWin32(RGB(255, 166, 166))
                     e.CellStyle.SelectionBackColor = Color.Red
-                ElseIf NZ(grd("Zugewiesen", e.RowIndex).Value) < NZ(grd("MengeBestellt", e.RowIndex).Value) Then
+                ElseIf UtilDouble.NZ(grd("Zugewiesen", e.RowIndex).Value) < UtilDouble.NZ(grd("MengeBestellt", e.RowIndex).Value) Then
                     e.CellStyle.BackColor = Color.Orange
                     e.CellStyle.SelectionBackColor = Color.LightGray
                 Else

@@ -168,8 +168,7 @@ Public Class ArtikelDetailsSonstWaehrung
         Tmp = EvrovanMsgBox.Show("Aktuellen Datensatz wirklich löschen?",
                                  EvrovanMsgBoxStyle.PictureInformation _
                                  Or EvrovanMsgBoxStyle.ButtonYesNo _
-                                 Or EvrovanMsgBoxStyle.DefaultButtonNo _
-                                 Or EvrovanMsgBoxStyle.ButtonText,
+                                 Or EvrovanMsgBoxStyle.DefaultButtonNo,
                                  "Löschen", "Nicht löschen", "ArtikelDetailsSonstWaehrung", "Löschen", "Frage")
         ' Only Yes removes the row. "Nicht löschen" is the default button.
         If Tmp = EvrovanMsgBoxResult.EvrovanYes Then

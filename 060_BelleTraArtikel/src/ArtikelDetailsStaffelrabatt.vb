@@ -149,9 +149,9 @@ Public Class ArtikelDetailsStaffelrabatt
     Private Sub Löschen()
         Dim Antw As EvrovanMsgBoxResult
 
-        Antw = EvrovanMsgBox.Show("Aktuellen Datensatz wirklich löschen?", EvrovanMsgBoxStyle.cmdbtnLöschen_cmdbtnCancel, "Löschen", "Nicht löschen", "ArtikelDetailsPreisgrupen", "Löschen", "Frage")
+        Antw = EvrovanMsgBox.Show("Aktuellen Datensatz wirklich löschen?", EvrovanMsgBoxStyle.DialogLoeschen, "Löschen", "Nicht löschen", "ArtikelDetailsPreisgrupen", "Löschen", "Frage")
 
-        If Antw = EvrovanMsgBoxResult.Löschen Then
+        If Antw = EvrovanMsgBoxResult.EvrovanYes Then
 
             bsRabattstaffel.RemoveCurrent()
             setDeleteItemsEnabled()

@@ -74,7 +74,7 @@ Partial Class ArtikelDetailsVerpackEinheiten
         Me.btnPrev.Belletra_BorderRadius = 0
         Me.btnPrev.Belletra_BorderSize = 1
         Me.btnPrev.Belletra_UseCustomFlatDesign = False
-        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Image
+        Me.btnPrev.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnPrev.EvrovanClickOnEnter = False
         Me.btnPrev.EvrovanImageKey = "PfeilLinks"
         '
@@ -99,7 +99,7 @@ Partial Class ArtikelDetailsVerpackEinheiten
         Me.btnNext.Belletra_BorderRadius = 0
         Me.btnNext.Belletra_BorderSize = 1
         Me.btnNext.Belletra_UseCustomFlatDesign = False
-        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Image
+        Me.btnNext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnNext.EvrovanClickOnEnter = False
         Me.btnNext.EvrovanImageKey = "PfeilRechts"
         '
@@ -212,7 +212,7 @@ Partial Class ArtikelDetailsVerpackEinheiten
         '
         Me.grdVerpackEinheiten.EvrovanDGVEditColumns = Nothing
         Me.grdVerpackEinheiten.EvrovanDGVRegistryKey = "ArtikelDetailsEAN_grdEAN"
-        Me.grdVerpackEinheiten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NoInvisibleCols
+        Me.grdVerpackEinheiten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.grdVerpackEinheiten.EvrovanDGVShowColumnsMenue = False
         Me.grdVerpackEinheiten.EvrovanEnableSystemContextMenu = False
         '

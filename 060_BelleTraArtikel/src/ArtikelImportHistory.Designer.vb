@@ -84,7 +84,7 @@ Partial Class ArtikelImportHistory
         Me.grdArtikel.EvrovanDGVColsNotInvisible = Nothing
         Me.grdArtikel.EvrovanDGVEditColumns = Nothing
         Me.grdArtikel.EvrovanDGVRegistryKey = ""
-        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.RechnerUndCUser
+        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         '
         'Artikelident
         '

@@ -91,7 +91,7 @@ Partial Class ArtikelStapel
         Me.Name = "ArtikelStapel"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.keine
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.Text = "Stapelverarbeitung"
         Me.ResumeLayout(False)
 

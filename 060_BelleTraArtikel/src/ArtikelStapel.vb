@@ -18,7 +18,7 @@ Public Class ArtikelStapel
         Me.InitializeComponent()
 
         'Bilder zuweisen und Größe setzen, die in designer nicht korrekt zugewiesen werden kann
-        Me.trvNavigation.ImageList = Bilder.ImageListMenueImage
+        Me.trvNavigation.ImageList = Quatero.Basis.App.Bilder.ImageListMenueImage
         ' Font name, size and style come from the registry; the designer font supplies each
         ' default, so missing settings leave the tree unchanged.
         Me.trvNavigation.Font = New Font(

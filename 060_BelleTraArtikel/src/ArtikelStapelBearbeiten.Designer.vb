@@ -462,7 +462,7 @@ Partial Class ArtikelStapelBearbeiten
         Me.grdTabelle.EvrovanDGVDefaultColumns.Add(BelletraDataGridViewDefaultColumn46)
         Me.grdTabelle.EvrovanDGVEditColumns = Nothing
         Me.grdTabelle.EvrovanDGVRegistryKey = "ArtikelLibrasStapelverarbeitung_grdAuswahl"
-        Me.grdTabelle.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Invisible
+        Me.grdTabelle.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndVisible
         Me.grdTabelle.EvrovanDGVStyle = True
         '
         'grpSelektion

@@ -313,7 +313,7 @@ Public Class ArtikelStapelBearbeiten
                 strText = Replace(strText, "'", "''")
                 If IstVonFeld Then
                     Select Case TextVergleichOption
-                        Case ArtikelEingrenzFilterVergleichOption.StartetMit
+                        Case ArtikelEingrenzFilterVergleichOption.BeginntMit
                             Return "'" & strText & "%'"
                         Case ArtikelEingrenzFilterVergleichOption.EndetMit
                             Return "'%" & strText & "'"
@@ -376,8 +376,8 @@ Public Class ArtikelStapelBearbeiten
                 Select Case cmbVergleich.SelectedValue
                     Case ArtikelEingrenzFilterVergleichOption.Gleich
                         strReturn = strReturn & "=" & GetFeldWertFürVergleich(grpSelektion.Controls("txtVergleichMit" & nCmbNummer).Text, cmbFeldName, True, ArtikelEingrenzFilterVergleichOption.Gleich)
-                    Case ArtikelEingrenzFilterVergleichOption.StartetMit
-                        strReturn = strReturn & " LIKE " & GetFeldWertFürVergleich(grpSelektion.Controls("txtVergleichMit" & nCmbNummer).Text, cmbFeldName, True, ArtikelEingrenzFilterVergleichOption.StartetMit)
+                    Case ArtikelEingrenzFilterVergleichOption.BeginntMit
+                        strReturn = strReturn & " LIKE " & GetFeldWertFürVergleich(grpSelektion.Controls("txtVergleichMit" & nCmbNummer).Text, cmbFeldName, True, ArtikelEingrenzFilterVergleichOption.BeginntMit)
                     Case ArtikelEingrenzFilterVergleichOption.EndetMit
                         strReturn = strReturn & " LIKE " & GetFeldWertFürVergleich(grpSelektion.Controls("txtVergleichMit" & nCmbNummer).Text, cmbFeldName, True, ArtikelEingrenzFilterVergleichOption.EndetMit)
                     Case ArtikelEingrenzFilterVergleichOption.Beinhaltet

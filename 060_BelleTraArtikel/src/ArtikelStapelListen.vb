@@ -62,7 +62,7 @@ Public Class ArtikelStapelListen
     ''' Returns Nothing when no option, parent or subform is set, or when the subform is not an
     ''' ArtikelStapelEingrVorschau. Callers must accept Nothing.
     ''' </summary>
-    Private Function GetSortierung() As lorreZo.DruckSortierung
+    Private Function GetSortierung() As Quatero.Kundendienst.Allgemein.KDDruckProviderBasis.DruckSortierung
         If Not m_ArtikelStapelOption Is Nothing Then
             If Not m_ArtikelStapelOption.FormStapelParent Is Nothing Then
                 If Not m_ArtikelStapelOption.FormStapelParent.SubFormHolder1.SubForm Is Nothing Then

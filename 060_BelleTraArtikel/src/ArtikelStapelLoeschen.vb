@@ -34,9 +34,9 @@ Public Class ArtikelStapelLoeschen
             ' from ArtikelAuswahlStapel.
             m_ArtikelStapelOption.FormStapelParent.EingrenzAuswahlSpeichern()
 
-            ' Single quotes in ProgID are doubled so the value stays inside the SQL string
+            ' Single quotes in the computer id are doubled so the value stays inside the SQL string
             ' literal; only rows of this workstation are read.
-            Dim tbl = SqlConnector.GetData("SELECT Nummer, Gruppe FROM ArtikelAuswahlStapel WHERE Auswahl=1 AND RechnerId='" & Replace(GlobalVar.ProgID, "'", "''") & "'", False)
+            Dim tbl = SqlConnector.GetData("SELECT Artikelident FROM ArtikelAuswahlStapel WHERE Auswahl=1 AND RechnerId='" & Replace(SqlConnector.GetSqlComputerId, "'", "''") & "'", False)
             Dim Artikel As Artikel = Nothing
             Dim lResult As ArtikelLöschenResult
             Dim liDel As New List(Of ArtikelLöschenResult)
@@ -53,13 +53,13 @@ Public Class ArtikelStapelLoeschen
             Next
             Dim msg As String = ""
             For Each l As ArtikelLöschenResult In liDel
-                msg += l.ArtikelToDelete.ArtikelIdent & " wurde nicht gelöscht. " & l.ReturnText & vbCrLf + vbCrLf
+                msg += l.Artikelident & " wurde nicht gelöscht. " & l.ReturnText & vbCrLf + vbCrLf
             Next
             If liDel.Count > 0 Then
                 EvrovanTextZoomBox.Show(msg, "Folgende Artikel wurden nicht gelöscht", True)
             End If
 
-            ProgLog.Anlegen(Logging.LibrasModul.KNT, "Stapellöschen", Logging.Wichtigkeit.Mittel)
+            ProgLog.Anlegen(Logging.LibrasModul.ArtikelStamm, "Stapellöschen", Logging.Wichtigkeit.Normal)
             Dim i = m_ArtikelStapelOption.FormStapelParent.SubFormHolder1.SubForm
             Dim frm = TryCast(i, ArtikelStapelEingrVorschau)
             If Not frm Is Nothing Then

@@ -85,7 +85,7 @@ Public Class ArtikelVKKalkulierenNonBook
                 VKNeu.Text = FormatBetrag(Convert.ToDouble(EKNeu.Text) * (1 + Convert.ToDouble(Replace(AufschlagNeu.Text, "%", "")) / 100) * (1 + dblMWSTSatz))
                 ' The rounding table applies only for an ID above zero.
                 If intUseRundungID > 0 Then
-                    VKNeu.Text = FormatBetrag(Basis.Datentypen.UtilDouble.RundeLautTabelle(Convert.ToDouble(VKNeu.Text), intUseRundungID))
+                    VKNeu.Text = FormatBetrag(Quatero.Basis.Datentypen.UtilDouble.RundeLautTabelle(Convert.ToDouble(VKNeu.Text), intUseRundungID))
                 End If
 
             End If

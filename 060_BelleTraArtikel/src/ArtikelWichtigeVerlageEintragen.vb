@@ -90,7 +90,7 @@ Public Class ArtikelWichtigeVerlageEintragen
             ' saved first. Single quotes are doubled to keep the prefix inside the SQL literal.
             Dim id As Int64 = Quatero.Basis.Datentypen.UtilInt.NZ(Quatero.Basis.Datenbank.SQLConnect.DLookUp("ID", "Artikel_WichtigeVerlage", "ISBNPräfix='" & val.Replace("'", "''") & "'"), 0)
             If (Quatero.Basis.Datentypen.UtilInt.NumLeer(id) = False) Then
-                Quatero.Basis.Forms.EvrovanMsgBox.Show("Dieser Präfix existiert bereits!" & vbCrLf & "Speichern nicht möglich!", , "Präfix schon vorhanden")
+                Quatero.Basis.Forms.EvrovanMsgBox.Show("Dieser Präfix existiert bereits!" & vbCrLf & "Speichern nicht möglich!", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly, "Präfix schon vorhanden")
                 Exit Sub
             End If
 

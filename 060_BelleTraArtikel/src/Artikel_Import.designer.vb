@@ -408,7 +408,7 @@ Partial Class Artikel_Import
         Me.grdImport.EvrovanDGVColsNotInvisible = Nothing
         Me.grdImport.EvrovanDGVEditColumns = Nothing
         Me.grdImport.EvrovanDGVRegistryKey = ""
-        Me.grdImport.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NurGrösseUndPosition
+        Me.grdImport.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         '
         'colExcelFelder
         '

@@ -515,7 +515,7 @@ Public Class Artikel_Import
                 End If
             Next
             If Vorhanden = False Then
-                EvrovanMsgBox.Show("Die ausgewählte Spalte konnte in der Excle Tabelle nicht gefunden werden. Eventuell haben Sie das falsch Schema zum Einlesen gewähl", EvrovanMsgBoxStyle.DenyOnly)
+                EvrovanMsgBox.Show("Die ausgewählte Spalte konnte in der Excle Tabelle nicht gefunden werden. Eventuell haben Sie das falsch Schema zum Einlesen gewähl", EvrovanMsgBoxStyle.ButtonOKOnly)
             End If
         ElseIf grdImport.Columns(SpaltenIndex).Name = "colArtikelFelder" AndAlso Not UtilString.IsStringLeer(grdImport.Item("colArtikelFelder", ZeilenIndex).Value) Then
             For Each Zeile As DataRow In m_ArtikelFelderDt.Rows
@@ -978,8 +978,8 @@ Public Class Artikel_Import
                                         Sql.FehlermeldungIgnorieren = True
                                         Sql.Execute()
                                     Catch ex As Exception
-                                        Logging.Warn(Logging.LibrasModul.Artikel, "Fehler beim Import von Zeile mit ISBN " & ISBN)
-                                        Logging.Exception(Logging.LibrasModul.Artikel, ex)
+                                        Logging.Warn(Logging.LibrasModul.ArtikelStamm, "Fehler beim Import von Zeile mit ISBN " & ISBN)
+                                        Logging.Exception(Logging.LibrasModul.ArtikelStamm, ex)
                                         ' Failures writing the purchase row are counted apart from
                                         ' failures creating the article.
                                         anzImportError = anzImportError + 1
@@ -992,8 +992,8 @@ Public Class Artikel_Import
                                 ' in AnzArtikel.
                                 anzArtikelErstellt = anzArtikelErstellt + 1
                                 OK = False
-                                Logging.Warn(Logging.LibrasModul.Artikel, "Fehler beim Import von Zeile mit ISBN " & ISBN)
-                                Logging.Exception(Logging.LibrasModul.Artikel, ex)
+                                Logging.Warn(Logging.LibrasModul.ArtikelStamm, "Fehler beim Import von Zeile mit ISBN " & ISBN)
+                                Logging.Exception(Logging.LibrasModul.ArtikelStamm, ex)
                             End Try
 
                             AnzArtikel = AnzArtikel + 1

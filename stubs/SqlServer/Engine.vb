@@ -180,7 +180,7 @@ Public Class Engine
         Select Case True
             Case TypeOf s Is SelectStatement : ExecSelect(DirectCast(s, SelectStatement))
             Case TypeOf s Is InsertStatement, TypeOf s Is UpdateStatement, TypeOf s Is DeleteStatement
-                Dim n = NonQuery(Dml(s))
+                Dim n = If(FmtOnly, 0, NonQuery(Dml(s))) ' SET FMTONLY ON (a client's schema-only call) changes no rows
                 RowCount = n : Done(n, Not NoCount, If(TypeOf s Is InsertStatement, &HC3S, If(TypeOf s Is DeleteStatement, &HC4S, &HC5S)))
             Case TypeOf s Is CreateTableStatement : NonQuery(CreateTable(DirectCast(s, CreateTableStatement)))
             Case TypeOf s Is AlterTableAddTableElementStatement

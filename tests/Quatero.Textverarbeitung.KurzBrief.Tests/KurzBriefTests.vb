@@ -29,7 +29,8 @@ Public Class KurzBriefTests
         Dim briefID As Integer
         Using main As New frmKurzBriefMain(adr.Nummer, AdrGruppe.Kunde)
             main.Show()
-            main.KurzBrief.Controls.Find("txtBetreff", True)(0).Text = "Angebot Dach"
+            Console.WriteLine("DBG " & main.Controls.Count & " " & main.KurzBrief.Controls.Count & " " & String.Join(",", main.KurzBrief.Controls.Cast(Of Control).Select(Function(c) c.Name & ":" & c.Controls.Count)))
+            main.Controls.Find("txtBetreff", True)(0).Text = "Angebot Dach"
             main.KurzBrief.InDBSpeichern()
             briefID = CInt(CType(main.BS_Brief.Current, DataRowView)("BriefID"))
         End Using

@@ -17,6 +17,13 @@ Namespace tblAuftrag_Formular_NeuTableAdapters
             End Using
         End Function
 
+        ''' <summary>All templates of form FormStatus (as FillBy).</summary>
+        Public Function GetDataByFormStatus(ByVal FormStatus As Integer) As tblAuftrag_Formular_Neu.Auftrag_Formular_NeuDataTable
+            Dim dataTable As New tblAuftrag_Formular_Neu.Auftrag_Formular_NeuDataTable
+            FillBy(dataTable, FormStatus)
+            Return dataTable
+        End Function
+
         ''' <summary>The template FormNummer of form FormStatus (none or one row).</summary>
         Public Function GetDataBy(ByVal FormStatus As Integer, ByVal FormNummer As Integer) As tblAuftrag_Formular_Neu.Auftrag_Formular_NeuDataTable
             Dim dataTable As New tblAuftrag_Formular_Neu.Auftrag_Formular_NeuDataTable
