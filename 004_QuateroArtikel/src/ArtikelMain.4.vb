@@ -136,13 +136,13 @@ Partial Public Class ArtikelMain
 
     End Sub
 
-    Private Sub DatenPlus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DatenPlus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Merkmale_DatenPlus.Click
 
         MerkmaleAnlegenDurchführen()
 
     End Sub
 
-    Private Sub Merkmale_DatenMinus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Merkmale_DatenMinus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Merkmale_DatenMinus.Click
         If EvrovanMsgBox.Show("Merkmal löschen", EvrovanMsgBoxStyle.ButtonYesNo,
 "Löschen", "Abbrechen", "Löschen") <> EvrovanMsgBoxResult.EvrovanYes Then Exit Sub
         For Each Zeile In Me.grdMerkmale.SelectedRows
@@ -152,7 +152,7 @@ Partial Public Class ArtikelMain
         MerkmaleDatenSpeichern()
     End Sub
 
-    Private Sub btnLieferantenIDAkt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnLieferantenIDAkt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLieferantenIDAkt.Click
 
         Dim LieferantenID As New HeatingLabel_LiefernantenIDs
 
@@ -179,11 +179,11 @@ Partial Public Class ArtikelMain
 
 #Region "UnterArtikelSchalter"
 
-    Private Sub btnUnterArtRauf_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnUnterArtRauf_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUnterArtRauf.Click
         UnterArtikelRauf()
     End Sub
 
-    Private Sub btnUnterArtRunter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnUnterArtRunter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUnterArtRunter.Click
         UnterArtikelRunter()
     End Sub
 

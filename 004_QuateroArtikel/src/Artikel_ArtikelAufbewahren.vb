@@ -43,9 +43,10 @@ Public Class Artikel_GelöschteBearbeiten
         ' With an empty date field, LöschenDatum is left unset and the grid is not narrowed by
         ' deletion date.
         If Not IsStringLeer(txtVonDatum.Text) Then ArtikelSuche.LöschenDatum = txtVonDatum.Text
-        ArtikelSuche.AnzeigeArt = ArtikelSuche.AnzeigeArten.AnzeigeGelöschte
+        ArtikelSuche.AnzeigeArt = Quatero.Artikel.ArtikelSuche.AnzeigeArtArtikel.Gelöschte
+        ArtikelSuche.SucheSortieren = Quatero.Artikel.ArtikelSuche.SucheSortieren.BestellNr
         ' The result is ignored on purpose; a failed load leaves the grid as it was.
-        If ArtikelSuche.ArtikelGridSetzen(grdArtikel, bNavArtikel, False, False, False, "BestellNr") Then
+        If ArtikelSuche.ArtikelGridSetzen(grdArtikel, bNavArtikel, False, False) Then
         Else
             'wenn es grade nicht läuft ist es auch egal
         End If

@@ -67,7 +67,7 @@ Partial Public Class Artikel_Finder
         ' Dialog and table modes save position and size without the min/max state, load the
         ' "Artikel" subform and hide the menu. Other modes keep their menu.
         If MaskenModus = ArtikelMaskenModus.Finder_Dialog Or MaskenModus = ArtikelMaskenModus.Finder_Tabelle Then
-            Me.EvrovanFormWindowSaveOption = FensterSpeicherOption.PositionUndGrößeNoMinMaxState
+            Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
             Subform_Besetzen("Artikel")
             Me.Menue.Visible = False
         End If
@@ -154,7 +154,7 @@ Partial Public Class Artikel_Finder
         Me.OK.Visible = False
         Me.Abbrechen.Visible = False
         Ausrichtung.Visible = False
-        Me.EvrovanFormWindowSaveOption = FensterSpeicherOption.PositionUndGrößeNoMinMaxState
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.HauptContainer.EvrovanSCSplitterSaveOption = 0
         Me.SplitContainer1.EvrovanSCSplitterSaveOption = 0
     End Sub

@@ -212,7 +212,7 @@ vbTab & "      When KleinteilKopf.ARt='8' THEN 'Auftrag'" & vbCrLf & _
 
     End Sub
 
-    Public Sub FormVorlageComboSetzen(ByRef cbo As EvrovanComboBox, Optional ByVal Formstatus As Integer = 0)
+    Public Sub FormVorlageComboSetzen(ByVal cbo As ComboBox, Optional ByVal Formstatus As Integer = 0)
         'Füllt cbo mit Nummer und Bezeichnung Auftrag-Formular 
         If Formstatus <> 0 Then
             ' Formstatus 0 means no filter, so all form templates are listed.

@@ -633,7 +633,7 @@ Partial Public Class Artikel_MakroBearbeiten
 
                     ' The new row is selected before the question, so the grid shows the macro the
                     ' items will go to.
-                    ZeileInGridMarkieren(grdMakro, "MakroNummer", m_MakroNummer)
+                    SharedFunktionen.ZeileInGridMarkieren(grdMakro, "MakroNummer", m_MakroNummer)
 
                     Dim antwort As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Möchten Sie jetzt die Artikel des Makros erfassen", _
                                   EvrovanMsgBoxStyle.ButtonYesNo, "Artikel erfassen", "nicht erfassen", _

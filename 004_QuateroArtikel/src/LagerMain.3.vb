@@ -333,7 +333,7 @@ Partial Public Class LagerMain
         End If
     End Sub
 
-    Private Sub ArtikelDazu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ArtikelDazu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLagerDazu.Click
 
         LagerSatzAnlegen()
     End Sub

@@ -16,6 +16,7 @@ Partial Public Class Lager_Auswertung
         ' The same eingrenz variable is passed again to GetDruckDt_Wareneingang, so both calls
         ' must keep using this one variable.
         lagerbewegung.WhereEingrenzung = EingrenzungBasteln(eingrenz, False, False, False)
+        lagerbewegung.Parameter = EingrenzParameter
 
         lagerbewegung.EkArt = grpEkWahl.GetSelectedValue()
 

@@ -1,0 +1,60 @@
+Imports Quatero.Artikel
+Imports Quatero.Artikel.Daten
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
+Imports Xunit
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>The article finder's search and the goods-receipt list of the stock evaluation.</summary>
+Public Class ArtikelTests
+    Implements IClassFixture(Of ServerFixture)
+
+    Public Sub New(server As ServerFixture)
+        clsDBConnect.SetDBConnectString(SqlConnect.ConnectionString)
+        App.IsTest = True
+        ZugriffRecht.CurrentUserId = 1
+    End Sub
+
+    Private Shared Function ArtikelAnlegen(HKZ As String, BestellNr As String, Text1 As String) As Integer
+        Dim Neu As New ArtikelSatzVerarbeiten With {.DatenSourceFürOpenFestlegen = Sätze.DatenSourceBeimLesen.Artikel}
+        With Neu.m_ArtikelSatz
+            .HKZ = HKZ : .BestellNr = BestellNr : .Text1 = Text1 : .EK = 2 : .MengenEinheit = "m"
+        End With
+        Assert.True(Neu.AddArtikel())
+        Return CInt(SqlConnect.GetData("SELECT Nummer FROM Artikel WHERE HKZ='" & HKZ & "' AND BestellNr='" & BestellNr & "'").Rows(0)(0))
+    End Function
+
+    Private Shared Function Treffer(Begriff As String, HKZ As String) As String
+        Return String.Join(",", Artikel_Finder.ArtikelSuchen(Begriff, HKZ).Rows.Cast(Of DataRow).Select(Function(r) r("HKZ") & "/" & r("BestellNr")))
+    End Function
+
+    <Fact>
+    Public Sub TheFinderFindsAnArticleByNumberOrTextOfTheChosenDealer()
+        ArtikelAnlegen("0001", "F-100", "Kupferrohr 15")
+        ArtikelAnlegen("0002", "F-101", "Kupferrohr 18")
+        SqlConnect.RunSql("UPDATE Artikel SET Gelöscht=1 WHERE BestellNr='F-101'")
+        ArtikelAnlegen("0002", "F-102", "Kupferbogen")
+
+        Assert.Equal("0001/F-100", Treffer("F-100", "0001"))
+        Assert.Equal("0001/F-100", Treffer("Kupferrohr", ""))
+        Assert.Equal("0002/F-102", Treffer("Kupfer", "0002"))
+        Assert.Equal("", Treffer("F-100", "0002"))
+    End Sub
+
+    <Fact>
+    Public Sub TheReceiptListShowsEachReceiptOrTheirSumPerArticle()
+        Dim ID = ArtikelAnlegen("0001", "W-100", "Muffe")
+        SqlConnect.RunSql("INSERT INTO LagerKopf (LagerArtikelIdent, Lagernummer, ArtikelIdent, BestellNr, HKZ, Lagerbestand) VALUES (9100, 1, " & ID & ", 'W-100', '0001', 7)")
+        SqlConnect.RunSql("INSERT INTO LagerBewegungsDaten (Lagernummer, LagerArtikelIdent, ArtikelIdent, EK_PREIS, Eingangsdatum, Zugang, Abgang, Kommission) VALUES " &
+                          "(1, 9100, " & ID & ", 2, '2026-03-01', 5, 0, 'K1'), (1, 9100, " & ID & ", 3, '2026-03-05', 4, 0, 'K2'), (1, 9100, " & ID & ", 3, '2026-03-06', 0, 2, 'K2')")
+        Dim Liste As New Lager_Listen With {.WhereEingrenzung = "Artikel.BestellNr = 'W-100'"}
+
+        Dim Einzeln = Liste.GetDruckDt_Wareneingang("1=1", Lager_Listen.DruckSortierung.EingangsDatum, True, False, False)
+        Assert.Equal("4,5", String.Join(",", Einzeln.Rows.Cast(Of DataRow).Select(Function(r) r("Zugang"))))
+
+        Dim Summe = Liste.GetDruckDt_Wareneingang("b.Kommission = 'K2'", Lager_Listen.DruckSortierung.BestellNr, False, True, True)
+        Assert.Equal("K2:4", String.Join(",", Summe.Rows.Cast(Of DataRow).Select(Function(r) r("Kommission") & ":" & r("GesamtZugang"))))
+    End Sub
+
+End Class
