@@ -74,16 +74,26 @@ End Class
 Public Class EvrovanDatanormDateienGridView
     Inherits EvrovanDataGridView
 
+    ''' <summary>Datanorm lists the Datanorm files; Online the UGL files on the server (the
+    ''' upload sends them as type 1); Offline is the UGL grid's state before it goes online.</summary>
     Public Enum eDateiTyp
         Datanorm
+        Online
+        Offline
     End Enum
 
     Public Property DateiTyp As eDateiTyp = eDateiTyp.Datanorm
+    ''' <summary>Leaves the PDF files out of the list that Show_Grid fetches.</summary>
+    Public Property OhnePdf As Boolean
 
     Public Sub Show_Grid(ByVal FirmenNummer As Long, ByVal KundenNummer As String, ByVal Benutzer As String, ByVal Passwort As String)
         Dim WebService As New Artikel_WebService With {.FirmenNummer = FirmenNummer, .SHKConnect_KdnR = KundenNummer,
             .SHKConnect_BenutzerName = Benutzer, .SHKConnect_Passwort = Passwort, .DateiTyp = DateiTyp}
-        DataSource = New Artikel_WebService.DatanormOnline(WebService).Dateienliste()
+        Dim Liste As DataTable = New Artikel_WebService.DatanormOnline(WebService).Dateienliste()
+        If OhnePdf AndAlso Liste IsNot Nothing AndAlso Liste.Columns.Contains("Dateiname") Then
+            Liste.DefaultView.RowFilter = "Dateiname NOT LIKE '*.pdf'"
+        End If
+        DataSource = Liste
     End Sub
 
     Private Function Wert(ByVal Spalte As String) As String

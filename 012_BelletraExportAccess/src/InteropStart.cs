@@ -132,7 +132,7 @@ public class InteropStart : InteropStart._InteropStart
     public void ÖffneFibu()
     {
       // The form is shown modeless, so this call returns at once while the window stays open.
-      Belletra.Export.Access.frmFibu f = new Belletra.Export.Access.frmFibu();
+      Quatero.FiBu.FiBuExportEingrenzung f = new Quatero.FiBu.FiBuExportEingrenzung(Quatero.FiBu.FiBuExportFilter.ModulOption.Debitoren);
       f.Show();
     }
 

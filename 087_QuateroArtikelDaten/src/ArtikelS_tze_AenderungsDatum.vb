@@ -15,7 +15,7 @@ Partial Public Class Sätze
 
         Property LeseArt As LeseArt
         Property opt_Sortierung As String
-        Private Property ProgID As String
+        Private Property ProgID As String = Artikel_GlobalVar.GetProgId
 
         Private Property dt As DataTable
 

@@ -121,7 +121,7 @@ Partial Class BankDTAUS
         Me.txtLastschriftSequenz.EvrovanDataBoundProzentBox = false
         Me.txtLastschriftSequenz.EvrovanFormatEnabled = false
         Me.txtLastschriftSequenz.EvrovanFormatString = "#,##0.00"
-        Me.txtLastschriftSequenz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DezimalKaufmännischKaufmännisch
+        Me.txtLastschriftSequenz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtLastschriftSequenz.EvrovanOnFocusCursorOnTextEnd = false
         Me.txtLastschriftSequenz.EvrovanOnFocusTextSelected = false
         Me.txtLastschriftSequenz.EvrovanProzentAusgabeAktivieren = false
@@ -150,7 +150,7 @@ Partial Class BankDTAUS
         Me.txtLastschriftSequenzView.EvrovanDataBoundProzentBox = false
         Me.txtLastschriftSequenzView.EvrovanFormatEnabled = false
         Me.txtLastschriftSequenzView.EvrovanFormatString = "#,##0.00"
-        Me.txtLastschriftSequenzView.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DezimalKaufmännischKaufmännisch
+        Me.txtLastschriftSequenzView.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtLastschriftSequenzView.EvrovanOnFocusCursorOnTextEnd = false
         Me.txtLastschriftSequenzView.EvrovanOnFocusTextSelected = false
         Me.txtLastschriftSequenzView.EvrovanProzentAusgabeAktivieren = false
@@ -178,7 +178,7 @@ Partial Class BankDTAUS
         Me.txtMandatsdatum.EvrovanDataBoundProzentBox = false
         Me.txtMandatsdatum.EvrovanFormatEnabled = false
         Me.txtMandatsdatum.EvrovanFormatString = "#,##0.00"
-        Me.txtMandatsdatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DezimalKaufmännischKaufmännisch
+        Me.txtMandatsdatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMandatsdatum.EvrovanOnFocusCursorOnTextEnd = false
         Me.txtMandatsdatum.EvrovanOnFocusTextSelected = false
         Me.txtMandatsdatum.EvrovanProzentAusgabeAktivieren = false
@@ -206,7 +206,7 @@ Partial Class BankDTAUS
         Me.txtMandatsNr.EvrovanDataBoundProzentBox = false
         Me.txtMandatsNr.EvrovanFormatEnabled = false
         Me.txtMandatsNr.EvrovanFormatString = "#,##0.00"
-        Me.txtMandatsNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DezimalKaufmännischKaufmännisch
+        Me.txtMandatsNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMandatsNr.EvrovanOnFocusCursorOnTextEnd = false
         Me.txtMandatsNr.EvrovanOnFocusTextSelected = false
         Me.txtMandatsNr.EvrovanProzentAusgabeAktivieren = false
@@ -233,7 +233,7 @@ Partial Class BankDTAUS
         Me.txtEmpfBIC.EvrovanDataBoundProzentBox = false
         Me.txtEmpfBIC.EvrovanFormatEnabled = false
         Me.txtEmpfBIC.EvrovanFormatString = "#,##0.00"
-        Me.txtEmpfBIC.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DezimalKaufmännischKaufmännisch
+        Me.txtEmpfBIC.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtEmpfBIC.EvrovanOnFocusCursorOnTextEnd = false
         Me.txtEmpfBIC.EvrovanOnFocusTextSelected = false
         Me.txtEmpfBIC.EvrovanProzentAusgabeAktivieren = false
@@ -260,7 +260,7 @@ Partial Class BankDTAUS
         Me.txtEmpfIBAN.EvrovanDataBoundProzentBox = false
         Me.txtEmpfIBAN.EvrovanFormatEnabled = false
         Me.txtEmpfIBAN.EvrovanFormatString = "#,##0.00"
-        Me.txtEmpfIBAN.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DezimalKaufmännischKaufmännisch
+        Me.txtEmpfIBAN.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtEmpfIBAN.EvrovanOnFocusCursorOnTextEnd = false
         Me.txtEmpfIBAN.EvrovanOnFocusTextSelected = false
         Me.txtEmpfIBAN.EvrovanProzentAusgabeAktivieren = false
@@ -287,7 +287,7 @@ Partial Class BankDTAUS
         Me.txtEmpfBLZ.EvrovanDataBoundProzentBox = false
         Me.txtEmpfBLZ.EvrovanFormatEnabled = false
         Me.txtEmpfBLZ.EvrovanFormatString = "#,##0.00"
-        Me.txtEmpfBLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DezimalKaufmännischKaufmännisch
+        Me.txtEmpfBLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtEmpfBLZ.EvrovanOnFocusCursorOnTextEnd = false
         Me.txtEmpfBLZ.EvrovanOnFocusTextSelected = false
         Me.txtEmpfBLZ.EvrovanProzentAusgabeAktivieren = false
@@ -314,7 +314,7 @@ Partial Class BankDTAUS
         Me.txtEmpfKontoNr.EvrovanDataBoundProzentBox = false
         Me.txtEmpfKontoNr.EvrovanFormatEnabled = false
         Me.txtEmpfKontoNr.EvrovanFormatString = "#,##0.00"
-        Me.txtEmpfKontoNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DezimalKaufmännischKaufmännisch
+        Me.txtEmpfKontoNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtEmpfKontoNr.EvrovanOnFocusCursorOnTextEnd = false
         Me.txtEmpfKontoNr.EvrovanOnFocusTextSelected = false
         Me.txtEmpfKontoNr.EvrovanProzentAusgabeAktivieren = false
@@ -340,7 +340,7 @@ Partial Class BankDTAUS
         Me.txtEmpfName.EvrovanDataBoundProzentBox = false
         Me.txtEmpfName.EvrovanFormatEnabled = false
         Me.txtEmpfName.EvrovanFormatString = "#,##0.00"
-        Me.txtEmpfName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DezimalKaufmännischKaufmännisch
+        Me.txtEmpfName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtEmpfName.EvrovanOnFocusCursorOnTextEnd = false
         Me.txtEmpfName.EvrovanOnFocusTextSelected = false
         Me.txtEmpfName.EvrovanProzentAusgabeAktivieren = false
@@ -388,7 +388,7 @@ Partial Class BankDTAUS
         Me.txtAbsGläubigerID.EvrovanDataBoundProzentBox = false
         Me.txtAbsGläubigerID.EvrovanFormatEnabled = false
         Me.txtAbsGläubigerID.EvrovanFormatString = "#,##0.00"
-        Me.txtAbsGläubigerID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DezimalKaufmännischKaufmännisch
+        Me.txtAbsGläubigerID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtAbsGläubigerID.EvrovanOnFocusCursorOnTextEnd = false
         Me.txtAbsGläubigerID.EvrovanOnFocusTextSelected = false
         Me.txtAbsGläubigerID.EvrovanProzentAusgabeAktivieren = false
@@ -415,7 +415,7 @@ Partial Class BankDTAUS
         Me.txtAbsBIC.EvrovanDataBoundProzentBox = false
         Me.txtAbsBIC.EvrovanFormatEnabled = false
         Me.txtAbsBIC.EvrovanFormatString = "#,##0.00"
-        Me.txtAbsBIC.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DezimalKaufmännischKaufmännisch
+        Me.txtAbsBIC.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtAbsBIC.EvrovanOnFocusCursorOnTextEnd = false
         Me.txtAbsBIC.EvrovanOnFocusTextSelected = false
         Me.txtAbsBIC.EvrovanProzentAusgabeAktivieren = false
@@ -442,7 +442,7 @@ Partial Class BankDTAUS
         Me.txtAbsIBAN.EvrovanDataBoundProzentBox = false
         Me.txtAbsIBAN.EvrovanFormatEnabled = false
         Me.txtAbsIBAN.EvrovanFormatString = "#,##0.00"
-        Me.txtAbsIBAN.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DezimalKaufmännischKaufmännisch
+        Me.txtAbsIBAN.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtAbsIBAN.EvrovanOnFocusCursorOnTextEnd = false
         Me.txtAbsIBAN.EvrovanOnFocusTextSelected = false
         Me.txtAbsIBAN.EvrovanProzentAusgabeAktivieren = false
@@ -469,7 +469,7 @@ Partial Class BankDTAUS
         Me.txtAbsBLZ.EvrovanDataBoundProzentBox = false
         Me.txtAbsBLZ.EvrovanFormatEnabled = false
         Me.txtAbsBLZ.EvrovanFormatString = "#,##0.00"
-        Me.txtAbsBLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DezimalKaufmännischKaufmännisch
+        Me.txtAbsBLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtAbsBLZ.EvrovanOnFocusCursorOnTextEnd = false
         Me.txtAbsBLZ.EvrovanOnFocusTextSelected = false
         Me.txtAbsBLZ.EvrovanProzentAusgabeAktivieren = false
@@ -496,7 +496,7 @@ Partial Class BankDTAUS
         Me.txtAbsKontoNr.EvrovanDataBoundProzentBox = false
         Me.txtAbsKontoNr.EvrovanFormatEnabled = false
         Me.txtAbsKontoNr.EvrovanFormatString = "#,##0.00"
-        Me.txtAbsKontoNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DezimalKaufmännischKaufmännisch
+        Me.txtAbsKontoNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtAbsKontoNr.EvrovanOnFocusCursorOnTextEnd = false
         Me.txtAbsKontoNr.EvrovanOnFocusTextSelected = false
         Me.txtAbsKontoNr.EvrovanProzentAusgabeAktivieren = false
@@ -522,7 +522,7 @@ Partial Class BankDTAUS
         Me.txtAbsName.EvrovanDataBoundProzentBox = false
         Me.txtAbsName.EvrovanFormatEnabled = false
         Me.txtAbsName.EvrovanFormatString = "#,##0.00"
-        Me.txtAbsName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DezimalKaufmännischKaufmännisch
+        Me.txtAbsName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtAbsName.EvrovanOnFocusCursorOnTextEnd = false
         Me.txtAbsName.EvrovanOnFocusTextSelected = false
         Me.txtAbsName.EvrovanProzentAusgabeAktivieren = false
@@ -551,7 +551,7 @@ Partial Class BankDTAUS
         Me.grdNavigation.EvrovanDGVColsNotInvisible = Nothing
         Me.grdNavigation.EvrovanDGVEditColumns = Nothing
         Me.grdNavigation.EvrovanDGVRegistryKey = ""
-        Me.grdNavigation.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.UsersIntern
+        Me.grdNavigation.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdNavigation.EvrovanDGVStyle = true
         Me.grdNavigation.TabIndex = 7
         Me.grdNavigation.TabStop = false
@@ -582,7 +582,7 @@ Partial Class BankDTAUS
         Me.txtVZ2.EvrovanDataBoundProzentBox = false
         Me.txtVZ2.EvrovanFormatEnabled = false
         Me.txtVZ2.EvrovanFormatString = "#,##0.00"
-        Me.txtVZ2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DezimalKaufmännischKaufmännisch
+        Me.txtVZ2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVZ2.EvrovanOnFocusCursorOnTextEnd = false
         Me.txtVZ2.EvrovanOnFocusTextSelected = false
         Me.txtVZ2.EvrovanProzentAusgabeAktivieren = false
@@ -607,7 +607,7 @@ Partial Class BankDTAUS
         Me.txtVZ1.EvrovanDataBoundProzentBox = false
         Me.txtVZ1.EvrovanFormatEnabled = false
         Me.txtVZ1.EvrovanFormatString = "#,##0.00"
-        Me.txtVZ1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DezimalKaufmännischKaufmännisch
+        Me.txtVZ1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVZ1.EvrovanOnFocusCursorOnTextEnd = false
         Me.txtVZ1.EvrovanOnFocusTextSelected = false
         Me.txtVZ1.EvrovanProzentAusgabeAktivieren = false
@@ -631,7 +631,7 @@ Partial Class BankDTAUS
         Me.txtBetrag.EvrovanDataBoundProzentBox = false
         Me.txtBetrag.EvrovanFormatEnabled = true
         Me.txtBetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DezimalKaufmännischKaufmännisch
+        Me.txtBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBetrag.EvrovanOnFocusCursorOnTextEnd = false
         Me.txtBetrag.EvrovanOnFocusTextSelected = false
         Me.txtBetrag.EvrovanProzentAusgabeAktivieren = false
@@ -747,7 +747,7 @@ Partial Class BankDTAUS
         Me.btnDrucken.Location = New System.Drawing.Point(595, 426)
         Me.btnDrucken.Name = "btnDrucken"
         Me.btnDrucken.Size = New System.Drawing.Size(105, 32)
-        Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Gross
+        Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnDrucken.EvrovanClickOnEnter = false
         Me.btnDrucken.EvrovanImageKey = "Drucken"
         Me.btnDrucken.TabIndex = 28
@@ -811,7 +811,7 @@ Partial Class BankDTAUS
         Me.txtVZ3.EvrovanDataBoundProzentBox = false
         Me.txtVZ3.EvrovanFormatEnabled = false
         Me.txtVZ3.EvrovanFormatString = "#,##0.00"
-        Me.txtVZ3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DezimalKaufmännischKaufmännisch
+        Me.txtVZ3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVZ3.EvrovanOnFocusCursorOnTextEnd = true
         Me.txtVZ3.EvrovanOnFocusTextSelected = false
         Me.txtVZ3.EvrovanProzentAusgabeAktivieren = false
@@ -844,7 +844,7 @@ Partial Class BankDTAUS
         Me.Name = "BankDTAUS"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.GrößeVerschiebenUndStatus
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.Text = "DTAUS erstellen"
         Me.grpBank1.ResumeLayout(false)
         Me.grpBank1.PerformLayout

@@ -50,7 +50,7 @@ Public Class BankDTAUS
         If m_Ansicht = Ansicht.Debitoren Then
             ' BetragKomplett is built as text for display only, and txtBetrag is read-only. For
             ' example, 12 and 50 become "12,50".
-            SqlRe = SqlConnector.GetDataEdit("SELECT d.*, CONVERT(varchar,d.BetragEUR) + ',' + CONVERT(varchar,d.BetragEURCent) As BetragKomplett FROM DebiVerw_DTAUS As d WHERE RechnerId='" & SqlConnector.GetSqlComputerId & "'")
+            SqlRe = FiBuConnect.SqlConnector.GetDataEdit("SELECT d.*, CONVERT(varchar,d.BetragEUR) + ',' + CONVERT(varchar,d.BetragEURCent) As BetragKomplett FROM DebiVerw_DTAUS As d WHERE RechnerId='" & FiBuConnect.SqlConnector.GetSqlComputerId & "'")
             SetDaten()
             grdNavigation.Columns("KundNummer").Visible = True
             ' The grpBank1 controls are bound to the Empf columns, so in this view they show the
@@ -58,7 +58,7 @@ Public Class BankDTAUS
             grpBank1.Text = "Absender"
             grpBank2.Text = "Empfänger"
         ElseIf m_Ansicht = Ansicht.Kreditoren Or m_Ansicht = Ansicht.KreditorenUeberweisung Then
-            SqlRe = SqlConnector.GetDataEdit("SELECT k.*, CONVERT(varchar,k.BetragEUR) + ',' + CONVERT(varchar,k.BetragEURCent) As BetragKomplett FROM Auftrag_Kreditoren_VarDTDaten As k WHERE k.RechnerId='" & SqlConnector.GetSqlComputerId & "'")
+            SqlRe = FiBuConnect.SqlConnector.GetDataEdit("SELECT k.*, CONVERT(varchar,k.BetragEUR) + ',' + CONVERT(varchar,k.BetragEURCent) As BetragKomplett FROM Auftrag_Kreditoren_VarDTDaten As k WHERE k.RechnerId='" & FiBuConnect.SqlConnector.GetSqlComputerId & "'")
             SetDaten()
             grdNavigation.Columns("LiefNummer").Visible = True
             grpBank1.Text = "Empfänger"
@@ -236,7 +236,7 @@ Public Class BankDTAUS
     End Sub
 
     Private Sub btnAssistent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAssistent.Click
-        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Vorgaben, "Überweisung/Bankdatei", True, Nothing, VorgabeBaumConfigFile.Standard)
+        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Allgemein, "Überweisung/Bankdatei", True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
     End Sub
 
     Private Sub bs_CurrentChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bs.CurrentChanged
@@ -289,7 +289,7 @@ Public Class BankDTAUS
         ' Clearing DataSource first lets DisplayMember and ValueMember be reapplied to the new
         ' table.
         cmbFormular.DataSource = Nothing
-        cmbFormular.DataSource = SqlConnector.GetData("SELECT f.FormNummer, f.VorlagenBez FROM Auftrag_Formular_Neu As f WHERE f.FormStatus=" & DrkÜberweisung)
+        cmbFormular.DataSource = FiBuConnect.SqlConnector.GetData("SELECT f.FormNummer, f.VorlagenBez FROM Auftrag_Formular_Neu As f WHERE f.FormStatus=" & DrkÜberweisung)
         cmbFormular.DisplayMember = "VorlagenBez"
         cmbFormular.ValueMember = "FormNummer"
         ' Falls back to template 1 when the stored default is missing.
@@ -299,7 +299,7 @@ Public Class BankDTAUS
     Private Sub LadeVorlagenAccessBerichte()
         m_ÜberweisungenÜberDrke = False
         cmbFormular.DataSource = Nothing
-        cmbFormular.DataSource = SqlConnector.GetData("SELECT DISTINCT ÜberweisungsAusdrucke.FormID, ÜberweisungsAusdrucke.Beschreibung FROM ÜberweisungsAusdrucke")
+        cmbFormular.DataSource = FiBuConnect.SqlConnector.GetData("SELECT DISTINCT ÜberweisungsAusdrucke.FormID, ÜberweisungsAusdrucke.Beschreibung FROM ÜberweisungsAusdrucke")
         cmbFormular.DisplayMember = "Beschreibung"
         cmbFormular.ValueMember = "FormID"
         cmbFormular.SelectedValue = VorgabeInt.GetVorgabewert("ueberwVorlageNummer", 1)

@@ -173,7 +173,7 @@ Public Class FiBuConnect
                 cmd.ExecuteNonQuery()
 
             ' The logged number is the count taken before the update.
-            ProgLog.Anlegen(ProgLog.EvrovanModul.FiBu, Anzahl & " Debitoren GoBD gesperrt.", ProgLog.Wichtigkeit.Normal)
+            ProgLog.Anlegen(ProgLog.EvrovanModul.Fibu_Export, Anzahl & " Debitoren GoBD gesperrt.", ProgLog.Wichtigkeit.unkritisch)
             Return True
 
         Catch ex As Exception

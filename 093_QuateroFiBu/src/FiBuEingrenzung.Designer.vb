@@ -200,7 +200,7 @@ Partial Class FiBuEingrenzung
         Me.dtpBuchDatumBis.Location = New System.Drawing.Point(219, 278)
         Me.dtpBuchDatumBis.Name = "dtpBuchDatumBis"
         Me.dtpBuchDatumBis.Size = New System.Drawing.Size(121, 20)
-        Me.dtpBuchDatumBis.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.eTag
+        Me.dtpBuchDatumBis.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Tag
         Me.dtpBuchDatumBis.TabIndex = 57
         Me.dtpBuchDatumBis.Value = New Date(2020, 6, 17, 0, 0, 0, 0)
         Me.dtpBuchDatumBis.ValueChangedCallback = Nothing
@@ -212,7 +212,7 @@ Partial Class FiBuEingrenzung
         Me.dtpBuchDatumVon.Location = New System.Drawing.Point(76, 278)
         Me.dtpBuchDatumVon.Name = "dtpBuchDatumVon"
         Me.dtpBuchDatumVon.Size = New System.Drawing.Size(121, 20)
-        Me.dtpBuchDatumVon.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.eTag
+        Me.dtpBuchDatumVon.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Tag
         Me.dtpBuchDatumVon.TabIndex = 56
         Me.dtpBuchDatumVon.Value = New Date(2020, 6, 17, 0, 0, 0, 0)
         Me.dtpBuchDatumVon.ValueChangedCallback = Nothing

@@ -356,7 +356,7 @@ Partial Class FiBuExportEingrenzung
         Me.btnExport.Location = New System.Drawing.Point(583, 493)
         Me.btnExport.Name = "btnExport"
         Me.btnExport.Size = New System.Drawing.Size(105, 32)
-        Me.btnExport.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Big
+        Me.btnExport.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnExport.EvrovanClickOnEnter = False
         Me.btnExport.EvrovanImageKey = "OK"
         Me.btnExport.TabIndex = 31

@@ -99,9 +99,9 @@ Public Class FiBuExportEingrenzung
             bNavAuswahl.BindingSource = bs
             grdAuswahl.DataSource = bs
             grdAuswahl.EvrovanDGVColsNotInvisible = {"ID"}
-            grdAuswahl.SetColumnFormat("Betrag", EvrovanDataGridViewColumnFormat.Währung)
+            grdAuswahl.SetColumnFormat("Betrag", EvrovanDataGridViewColumnFormat.Betrag)
             grdAuswahl.SetColumnFormat("BuchDatum", EvrovanDataGridViewColumnFormat.Datum)
-            grdAuswahl.SetColumnFormat("Auswahl", EvrovanDataGridViewColumnFormat.Checkbox)
+            grdAuswahl.SetColumnFormat("Auswahl", EvrovanDataGridViewColumnFormat.AuswahlFeld)
             'Spalte Immer Rechts bündig 
             grdAuswahl.Columns("UST").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             ' All columns are set read-only first, then only Auswahl is opened again; reversing
@@ -206,7 +206,7 @@ Public Class FiBuExportEingrenzung
                 ' appear in front.
                 Me.Activate()
                 If Result Then
-                    If EvrovanMsgBox.Show("FiBuExport erfolgreich!" & vbNewLine & "Ausgewählte Buchungen auf Status", EvrovanMsgBoxStyle.QuestionYesNo, "Gebucht setzen", "Nicht gebucht", "FiBuExport", "GebuchtSetzen") = EvrovanMsgBoxResult.Yes Then
+                    If EvrovanMsgBox.Show("FiBuExport erfolgreich!" & vbNewLine & "Ausgewählte Buchungen auf Status", EvrovanMsgBoxStyle.ButtonYesNo, "Gebucht setzen", "Nicht gebucht", "FiBuExport", "GebuchtSetzen") = EvrovanMsgBoxResult.EvrovanYes Then
                         FiBuConnect.FiBuExportStatusSetzen(m_Modul, FiBuConnect.ExportStatus.Gebucht)
                     End If
 
@@ -215,7 +215,7 @@ Public Class FiBuExportEingrenzung
                     If m_Modul = FiBuExportFilter.ModulOption.Debitoren Then
                         'FiBuExportWie ausgewählt, werden Rechnungen markiert,
                         'mit dem festschreiben
-                        If EvrovanMsgBox.Show("Möchten Sie die ausgewählten Debitoren nach GoBD festschreiben?", EvrovanMsgBoxStyle.ExclamationYesNo, "Festschreiben", "Nicht festschreiben", "FiBuExport", "GoBDFestschFiBu") = EvrovanMsgBoxResult.Yes Then
+                        If EvrovanMsgBox.Show("Möchten Sie die ausgewählten Debitoren nach GoBD festschreiben?", EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.PictureExclamation, "Festschreiben", "Nicht festschreiben", "FiBuExport", "GoBDFestschFiBu") = EvrovanMsgBoxResult.EvrovanYes Then
                             FiBuConnect.FiBuExportDebitorenGoBDGesperrtSetzen()
                         End If
                     End If
@@ -257,7 +257,7 @@ Public Class FiBuExportEingrenzung
             Exit Sub
         End If
 
-        If EvrovanMsgBox.Show("Möchten Sie die ausgewählten Debitoren nach GoBD festschreiben?", EvrovanMsgBoxStyle.ExclamationYesNo, "Festschreiben", "Nicht festschreiben", "FiBuExport", "GoBDFestschreiben") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Möchten Sie die ausgewählten Debitoren nach GoBD festschreiben?", EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.PictureExclamation, "Festschreiben", "Nicht festschreiben", "FiBuExport", "GoBDFestschreiben") = EvrovanMsgBoxResult.EvrovanYes Then
             Cursor = Cursors.WaitCursor
             If FiBuConnect.FiBuExportDebitorenGoBDGesperrtSetzen() Then
                 MsgBox("Die ausgewählten Debitoren wurden erfolgreich nach GoBD festgeschrieben!", MsgBoxStyle.Information, "Quatero")
@@ -276,9 +276,9 @@ Public Class FiBuExportEingrenzung
 
     Private Sub btnEinstellungen_Click(sender As Object, e As EventArgs) Handles btnEinstellungen.Click
         If m_Modul = FiBuExportFilter.ModulOption.Debitoren Then
-            ProgramOptionsAufruf.OpenProgramOptionsGruppe(SpringSetting.DatevDebitorenExport)
+            ProgramOptionsAufruf.OpenProgramOptions("Debitoren")
         ElseIf m_Modul = FiBuExportFilter.ModulOption.Kreditoren Then
-            ProgramOptionsAufruf.OpenProgramOptionsGruppe(SpringSetting.DatevKreditorenExport)
+            ProgramOptionsAufruf.OpenProgramOptions("Kreditoren")
         End If
     End Sub
 

@@ -29,7 +29,7 @@ Public Class FiBuKonten
     End Property
     Public Shared ReadOnly Property D_ABSCHLAGRECHNUNG() As String
         Get
-            Return System.Enum.GetName(GetType(DebitorEvrovanKonto), DebitorEvrovanKonto.Abschlagsrechnung)
+            Return System.Enum.GetName(GetType(DebitorEvrovanKonto), DebitorEvrovanKonto.Abschlagrechnung)
         End Get
     End Property
     Public Shared ReadOnly Property D_GUTSCHRIFT() As String

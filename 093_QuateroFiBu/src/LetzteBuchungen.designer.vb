@@ -53,7 +53,7 @@ Partial Class LetzteBuchungen
         Me.grdBuchungen.EvrovanDGVColsNotInvisible = Nothing
         Me.grdBuchungen.EvrovanDGVEditColumns = Nothing
         Me.grdBuchungen.EvrovanDGVRegistryKey = ""
-        Me.grdBuchungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdBuchungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdBuchungen.EvrovanDGVStyle = True
         Me.grdBuchungen.TabIndex = 0
         '
@@ -63,7 +63,7 @@ Partial Class LetzteBuchungen
         Me.btnSchließen.Location = New System.Drawing.Point(571, 253)
         Me.btnSchließen.Name = "btnSchließen"
         Me.btnSchließen.Size = New System.Drawing.Size(89, 24)
-        Me.btnSchließen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnSchließen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSchließen.EvrovanImageKey = Nothing
         Me.btnSchließen.TabIndex = 1
         Me.btnSchließen.Text = "&Schließen"
@@ -75,7 +75,7 @@ Partial Class LetzteBuchungen
         Me.btnZuruecksetzen.Location = New System.Drawing.Point(12, 253)
         Me.btnZuruecksetzen.Name = "btnZuruecksetzen"
         Me.btnZuruecksetzen.Size = New System.Drawing.Size(89, 24)
-        Me.btnZuruecksetzen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnZuruecksetzen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnZuruecksetzen.EvrovanImageKey = Nothing
         Me.btnZuruecksetzen.TabIndex = 2
         Me.btnZuruecksetzen.Text = "Zurücksetzten"
@@ -132,7 +132,7 @@ Partial Class LetzteBuchungen
         Me.ShowInTaskbar = False
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.DoNoSave
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.Text = "Letzte Buchungen"
         Me.TopMost = True
         CType(Me.grdBuchungen, System.ComponentModel.ISupportInitialize).EndInit()

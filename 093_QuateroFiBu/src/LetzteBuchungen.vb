@@ -40,8 +40,8 @@ Public Class LetzteBuchungen
         grdBuchungen.Columns.Item("RechnerId").Visible = False
         grdBuchungen.Columns.Item("SqlTyp").HeaderText = "Aktion"
 
-        grdBuchungen.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.Date_MS_Sql)
-        grdBuchungen.SetColumnFormat("Betrag", EvrovanDataGridViewColumnFormat.Numeric)
+        grdBuchungen.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.Datum)
+        grdBuchungen.SetColumnFormat("Betrag", EvrovanDataGridViewColumnFormat.Betrag)
         ' Must run after the grid is bound, because it walks the grid rows.
         TexteSetzen()
     End Sub

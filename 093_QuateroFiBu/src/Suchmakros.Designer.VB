@@ -103,7 +103,7 @@ Partial Class Suchmakros
         Me.btnLoeschen.Location = New System.Drawing.Point(338, 25)
         Me.btnLoeschen.Name = "btnLoeschen"
         Me.btnLoeschen.Size = New System.Drawing.Size(26, 24)
-        Me.btnLoeschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnLoeschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnLoeschen.EvrovanClickOnEnter = False
         Me.btnLoeschen.EvrovanImageKey = "Minus"
         Me.btnLoeschen.TabIndex = 61
@@ -115,7 +115,7 @@ Partial Class Suchmakros
         Me.btnNeu.Location = New System.Drawing.Point(308, 25)
         Me.btnNeu.Name = "btnNeu"
         Me.btnNeu.Size = New System.Drawing.Size(26, 24)
-        Me.btnNeu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnNeu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnNeu.EvrovanClickOnEnter = False
         Me.btnNeu.EvrovanImageKey = "Plus"
         Me.btnNeu.TabIndex = 60

@@ -95,7 +95,7 @@ Public Class Suchmakros
         Neu()
     End Sub
     Private Sub btnLoeschen_Click(sender As Object, e As EventArgs) Handles btnLoeschen.Click
-        If EvrovanMsgBox.Show("Aktuellen Filter", EvrovanMsgBoxStyle.JaNein, "Löschen", "Nicht löschen", "DebitorenKreditorenFilter", "FilterLöschen") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Aktuellen Filter", EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Nicht löschen", "DebitorenKreditorenFilter", "FilterLöschen") = EvrovanMsgBoxResult.EvrovanYes Then
             bs.RemoveCurrent()
             Speichern()
         End If
@@ -202,7 +202,7 @@ Public Class Suchmakros
 
         Dim DebiGetOPFilter As New Debitoren.Allgemein.DebiGetOPFilter
         DebiGetOPFilter.Art = cmbArt.SelectedValue
-        DebiGetOPFilter.Grp = DebiGruppierung.AlsRechnung
+        DebiGetOPFilter.Grp = DebiGruppierung.RechNr
 
         If Not UtilString.IsStringLeer(txtAdr.Text) Then
             DebiGetOPFilter.KdName = "%" & txtAdr.Text & "%"

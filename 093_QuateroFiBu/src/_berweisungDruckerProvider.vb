@@ -152,7 +152,7 @@ Public Class ÜberweisungDruckProvider
         dsDummy.Tables.Add(dataTableDummy)
 
         ' The Vorschau flag chooses between preview mode and direct output to the printer.
-        druck = New clsDruckAllgemein(IIf(Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.MitVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucker),
+        druck = New clsDruckAllgemein(IIf(Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken),
             App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
         ' DruckVorlage is passed through unchanged, including its default of -1.
         druck.AddDocument(New clsAllgemeinerLLDatenProvider(FormNummerÜberweisung, DruckVorlage, ds, dsDummy, "Sonstiges Überweisungsträger"), "Sonstiges Überweisungsträger")

@@ -28,8 +28,9 @@ Public Class KurzBriefTests
         Dim adr = NeueAdresse("Kurzbrief Bau", "Sehr geehrter Herr Bau,")
         Dim briefID As Integer
         Using main As New frmKurzBriefMain(adr.Nummer, AdrGruppe.Kunde)
+            AddHandler main.Disposed, Sub() Console.WriteLine("DBGD " & Environment.StackTrace)
             main.Show()
-            Console.WriteLine("DBG " & main.Controls.Count & " " & main.KurzBrief.Controls.Count & " " & String.Join(",", main.KurzBrief.Controls.Cast(Of Control).Select(Function(c) c.Name & ":" & c.Controls.Count)))
+            Console.WriteLine("DBG " & main.IsDisposed & main.KurzBrief.IsDisposed & main.Controls.Count & " " & main.KurzBrief.Controls.Count & " " & String.Join(",", main.KurzBrief.Controls.Cast(Of Control).Select(Function(c) c.Name & ":" & c.Controls.Count)))
             main.Controls.Find("txtBetreff", True)(0).Text = "Angebot Dach"
             main.KurzBrief.InDBSpeichern()
             briefID = CInt(CType(main.BS_Brief.Current, DataRowView)("BriefID"))

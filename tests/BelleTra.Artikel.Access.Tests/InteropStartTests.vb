@@ -1,0 +1,49 @@
+Imports BelleTra.Artikel
+Imports BelleTra.Artikel.Access
+Imports Quatero.Basis.Registry
+Imports Xunit
+
+''' <summary>The Access front end's article calls (007 InteropStart) against the LiBraS stand-in.</summary>
+Public Class InteropStartTests
+    Implements IClassFixture(Of LibrasFixture)
+
+    Private Const Firma As String = "dordeRel-Buch"
+
+    ''' <summary>The company's database settings, which init reads, point at the test database.</summary>
+    Public Sub New(db As LibrasFixture)
+        RegistryStr.RegistryFirma = Firma
+        Dim verbindung = RegistryStr.GetSetting(RegistrySection.Pfade, "ODBC_Connect").Replace("evrovan", "libras")
+        For Each abschnitt In {RegistrySection.Datenbank, RegistrySection.libraPath}
+            RegistryStr.SaveSetting(abschnitt, "DatenMDB", IO.Path.Combine(IO.Path.GetTempPath(), "Libras.mdb"))
+            RegistryStr.SaveSetting(abschnitt, "ODBC_Connect", verbindung)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ArtikelNachISBNGefundenUndKalkuliert()
+        Dim art As New Artikel
+        Assert.True(art.AnlegenLeerSatz())
+        art.Bezeichnung = "Zugangsbuch"
+        art.ISBN = "978-3-16-148410-0"
+        Assert.True(art.Speichern())
+
+        Dim front As New InteropStart
+        front.init(Firma)
+        Assert.Equal(art.ArtikelIdent, front.ArtikelSuchenID("9783161484100"))
+
+        ' The pricing dialog: a new sales price entered and confirmed comes back to the caller.
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Name = "ArtikelVKKalkulieren")
+                               If f Is Nothing Then Return
+                               t.Stop()
+                               f.Controls.Find("VKNeu", True)(0).Text = "15"
+                               DirectCast(f.Controls.Find("cmdOK", True)(0), Button).PerformClick()
+                           End Sub
+        t.Start()
+        Dim ek As Double = 8, vk As Double = 12
+        Assert.True(front.ArtikelVKKalkulieren(8, 12, ek, vk, 7, 0))
+        Assert.Equal(15.0, vk)
+    End Sub
+
+End Class

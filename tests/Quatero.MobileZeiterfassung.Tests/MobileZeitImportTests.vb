@@ -1,0 +1,38 @@
+Imports Quatero.Basis.Datenbank
+Imports Quatero.MobileZeiterfassung
+Imports Xunit
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>The phones' time entries imported and booked by the mobile time recording (059), on the SQL Server stand-in.</summary>
+Public Class MobileZeitImportTests
+    Implements IClassFixture(Of ServerFixture)
+
+    Public Sub New(server As ServerFixture)
+    End Sub
+
+    <Fact>
+    Public Sub StartUndEnde_WerdenAlsEineBuchungGebucht()
+        SqlConnect.RunSql("INSERT INTO Adressen (Nummer, Gruppe, SuchName, LohnkostenProStunde) VALUES (801, 4, 'Monteur', 30)")
+        SqlConnect.RunSql("INSERT INTO ZF_Personal_SollArbeitszeiten (AdrGruppe, AdrNummer, ModellID, Jahr, FeiertageBezahlen) VALUES (4, 801, 9, 2026, 0)")
+        SqlConnect.RunSql("INSERT INTO ZeitErf_Arbeitszeiten (FID_Modell) VALUES (9)")
+        Dim pfad As String = IO.Path.Combine(IO.Path.GetTempPath(), "mzeit" & Guid.NewGuid().ToString("N"))
+        Dim eintraege As New ImportCollection
+        eintraege.Add(New Import With {.Datum = #3/10/2026 7:30:00 AM#, .HandyNr = "0170", .MonteurID = 801, .ProjektNr = "P-55", .Kostenstelle = "Info", .GPS = "51.3,9.5", .FileName = "a.txt"})
+        eintraege.Add(New Import With {.Datum = #3/10/2026 4:15:00 PM#, .HandyNr = "0170", .MonteurID = 801, .ProjektNr = "P-55", .Info = "ENDE", .FileName = "b.txt"})
+
+        Assert.True(eintraege.newBuchen(pfad))
+
+        Dim buchung As DataTable = SqlConnect.GetData("SELECT Art, VorgangsNr, Stunden, Lohnkosten, Kostenstelle FROM ZeitErf_TOMTOMBuchungen WHERE MonteurNr = 801")
+        Assert.Equal(1, buchung.Rows.Count)
+        Assert.Equal("P", buchung.Rows(0)("Art"))
+        Assert.Equal("55", buchung.Rows(0)("VorgangsNr"))
+        Assert.Equal(8.75, CDbl(buchung.Rows(0)("Stunden")))
+        Assert.Equal(30.0, CDbl(buchung.Rows(0)("Lohnkosten")))
+        Assert.Equal("", buchung.Rows(0)("Kostenstelle"))
+        Assert.Equal("51.3,9.5", SqlConnect.DLookUp("GPS_Start", "MZeitHistory", "MonteurID = 801"))
+        ' Both entries are paired, so none stays in the staging table.
+        Assert.Equal(0, SqlConnect.DCount("ID", "MZeitImport", "HandyNr = '0170'"))
+    End Sub
+
+End Class
