@@ -1903,7 +1903,6 @@ Partial Public Class clsLLDruckDatenEmpfänger
 
     Catch ex As Exception
       ' Any exception makes the result False; earlier steps are not undone.
-      ProgVars.AddDebug(TypDebugMeldungsArt.ErrorMsg, ex.ToString) 'DEBUGTMP
       Return False
     End Try
     Return True

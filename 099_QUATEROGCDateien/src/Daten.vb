@@ -94,7 +94,7 @@ Public Class Daten
         End If
 
         If Not System.IO.Directory.Exists(m_Vorgaben.GC_UGL_Pfad_Down) Then
-            If EvrovanMsgBox.Show("Das Verzeichnis ist nicht angelegt: " & m_Vorgaben.GC_UGL_Pfad_Down, EvrovanMsgBoxStyle.YesNo, "Pfad anlegen", "Abbrechen", "Pfad nicht vorhanden") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Das Verzeichnis ist nicht angelegt: " & m_Vorgaben.GC_UGL_Pfad_Down, EvrovanMsgBoxStyle.ButtonYesNo, "Pfad anlegen", "Abbrechen", "Pfad nicht vorhanden") = EvrovanMsgBoxResult.EvrovanYes Then
                 MkDir(m_Vorgaben.GC_UGL_Pfad_Down)
             Else
                 Exit Sub

@@ -98,7 +98,7 @@ Partial Class UGLDateiAuswahl
         Me.Quell_GCPfad.EvrovanDataBoundProzentBox = False
         Me.Quell_GCPfad.EvrovanFormatEnabled = False
         Me.Quell_GCPfad.EvrovanFormatString = "#,##0.00"
-        Me.Quell_GCPfad.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.C
+        Me.Quell_GCPfad.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.Quell_GCPfad.EvrovanOnFocusCursorOnTextEnd = False
         Me.Quell_GCPfad.EvrovanOnFocusTextSelected = False
         Me.Quell_GCPfad.EvrovanProzentAusgabeAktivieren = False
@@ -114,7 +114,7 @@ Partial Class UGLDateiAuswahl
         Me.Quell_Pfad_Suchen.Location = New System.Drawing.Point(475, 24)
         Me.Quell_Pfad_Suchen.Name = "Quell_Pfad_Suchen"
         Me.Quell_Pfad_Suchen.Size = New System.Drawing.Size(26, 24)
-        Me.Quell_Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.s26x24
+        Me.Quell_Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.Quell_Pfad_Suchen.EvrovanClickOnEnter = False
         Me.Quell_Pfad_Suchen.EvrovanImageKey = "Suchen"
         Me.Quell_Pfad_Suchen.TabIndex = 63
@@ -127,7 +127,7 @@ Partial Class UGLDateiAuswahl
         Me.VorgabenÖffnen.Location = New System.Drawing.Point(10, 19)
         Me.VorgabenÖffnen.Name = "VorgabenÖffnen"
         Me.VorgabenÖffnen.Size = New System.Drawing.Size(26, 24)
-        Me.VorgabenÖffnen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.s26x24
+        Me.VorgabenÖffnen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.VorgabenÖffnen.EvrovanClickOnEnter = False
         Me.VorgabenÖffnen.EvrovanImageKey = "Einstellungen"
         Me.VorgabenÖffnen.TabIndex = 64
@@ -182,7 +182,7 @@ Partial Class UGLDateiAuswahl
         Me.TransferStart.Location = New System.Drawing.Point(486, 279)
         Me.TransferStart.Name = "TransferStart"
         Me.TransferStart.Size = New System.Drawing.Size(38, 44)
-        Me.TransferStart.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.s38x44
+        Me.TransferStart.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.TransferStart.EvrovanClickOnEnter = False
         Me.TransferStart.EvrovanImageKey = "Datentransfer"
         Me.TransferStart.TabIndex = 72
@@ -197,7 +197,7 @@ Partial Class UGLDateiAuswahl
         Me.WebFirmenDazu.Location = New System.Drawing.Point(10, 125)
         Me.WebFirmenDazu.Name = "WebFirmenDazu"
         Me.WebFirmenDazu.Size = New System.Drawing.Size(26, 24)
-        Me.WebFirmenDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.s26x24
+        Me.WebFirmenDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.WebFirmenDazu.EvrovanClickOnEnter = False
         Me.WebFirmenDazu.EvrovanImageKey = ""
         Me.WebFirmenDazu.TabIndex = 70
@@ -213,7 +213,7 @@ Partial Class UGLDateiAuswahl
         Me.Start.Location = New System.Drawing.Point(53, 404)
         Me.Start.Name = "Start"
         Me.Start.Size = New System.Drawing.Size(105, 32)
-        Me.Start.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.s105x32
+        Me.Start.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.Start.EvrovanClickOnEnter = False
         Me.Start.EvrovanImageKey = "OK"
         Me.Start.TabIndex = 65
@@ -230,7 +230,7 @@ Partial Class UGLDateiAuswahl
         Me.ListeLöschen.Location = New System.Drawing.Point(475, 63)
         Me.ListeLöschen.Name = "ListeLöschen"
         Me.ListeLöschen.Size = New System.Drawing.Size(26, 24)
-        Me.ListeLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.s26x24
+        Me.ListeLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.ListeLöschen.EvrovanClickOnEnter = False
         Me.ListeLöschen.EvrovanImageKey = "Refresh"
         Me.ListeLöschen.TabIndex = 69
@@ -244,7 +244,7 @@ Partial Class UGLDateiAuswahl
         Me.btnDateiAufPlatteLöschen.Location = New System.Drawing.Point(9, 404)
         Me.btnDateiAufPlatteLöschen.Name = "btnDateiAufPlatteLöschen"
         Me.btnDateiAufPlatteLöschen.Size = New System.Drawing.Size(26, 24)
-        Me.btnDateiAufPlatteLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.s26x24
+        Me.btnDateiAufPlatteLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnDateiAufPlatteLöschen.EvrovanClickOnEnter = False
         Me.btnDateiAufPlatteLöschen.EvrovanImageKey = "Minus"
         Me.btnDateiAufPlatteLöschen.TabIndex = 75
@@ -275,7 +275,7 @@ Partial Class UGLDateiAuswahl
         Me.HauptContainer.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.HauptContainer.EvrovanSCPanel2MinSize = 25
         Me.HauptContainer.EvrovanSCSplitterRegistryKey = "Artikel_DatanormEinspielen"
-        Me.HauptContainer.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.USesKey
+        Me.HauptContainer.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.HauptContainer.EvrovanSplitterLineEnabled = True
         Me.HauptContainer.TabIndex = 72
         '
@@ -325,7 +325,7 @@ Partial Class UGLDateiAuswahl
         Me.grdZipExe.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn2)
         Me.grdZipExe.EvrovanDGVEditColumns = Nothing
         Me.grdZipExe.EvrovanDGVRegistryKey = "UGL_grdZipExe"
-        Me.grdZipExe.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.AllowChangesAndChangeDetection
+        Me.grdZipExe.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdZipExe.TabIndex = 72
         Me.grdZipExe.Visible = False
         '
@@ -376,7 +376,7 @@ Partial Class UGLDateiAuswahl
         Me.grdWebFirmen.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn8)
         Me.grdWebFirmen.EvrovanDGVEditColumns = Nothing
         Me.grdWebFirmen.EvrovanDGVRegistryKey = "UGL_OnlineFirmen"
-        Me.grdWebFirmen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.AllowChangesAndChangeDetection
+        Me.grdWebFirmen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdWebFirmen.TabIndex = 2
         Me.grdWebFirmen.Tag = "Online;"
         '
@@ -442,7 +442,7 @@ Partial Class UGLDateiAuswahl
         Me.grdGCDateien.EvrovanDGVColsNotInvisible = Nothing
         Me.grdGCDateien.EvrovanDGVEditColumns = Nothing
         Me.grdGCDateien.EvrovanDGVRegistryKey = "UGL__DateiListe"
-        Me.grdGCDateien.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.AllowChangesAndChangeDetection
+        Me.grdGCDateien.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdGCDateien.TabIndex = 67
         '
         'lblVerarbeitung
@@ -519,7 +519,7 @@ Partial Class UGLDateiAuswahl
         Me.grdWebDateien.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn17)
         Me.grdWebDateien.EvrovanDGVEditColumns = Nothing
         Me.grdWebDateien.EvrovanDGVRegistryKey = "Datanorm_OnlineDateien"
-        Me.grdWebDateien.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.AllowChangesAndChangeDetection
+        Me.grdWebDateien.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdWebDateien.TabIndex = 0
         '
         'UGLDateiAuswahl
@@ -536,7 +536,7 @@ Partial Class UGLDateiAuswahl
         Me.EvrovanFormControlsEnabledSetzen = True
         Me.EvrovanFormModul = Quatero.Basis.FormsCore.EvrovanFormModul.Artikel
         Me.EvrovanFormTabWithEnterEnabled = True
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.No
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.Text = "UGL Dateien"
         Me.DataOptionen.ResumeLayout(False)
         Me.DataOptionen.PerformLayout()

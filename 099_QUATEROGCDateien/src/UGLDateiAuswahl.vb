@@ -27,7 +27,7 @@ Public Class UGLDateiAuswahl
     Private SqlRe_OnlineFirmen As SqlConnectResult
     Private dt_Dateien As DataTable
 
-    Dim m_Datanorm As Datanorm
+    Dim m_Datanorm As Quatero.Artikel.Daten.Datanorm
     Private m_GCVorgaben As Vorgaben = New Vorgaben
 
     Private firmenListe As Datanorm_FirmenListe
@@ -81,7 +81,7 @@ Public Class UGLDateiAuswahl
 
         ' Single quotes in the ProgID are doubled so the value stays inside the SQL literal.
         Dim SqlString = "SELECT Einspielen, Dateiname, Beschreibung,ID,ProgId,URL,Groesse FROM GC_Dateien WHERE ProgID='" & Replace(m_ProgID, "'", "''") & "' Order By Dateiname"
-        SqlRe_Dateien = SqlConnector.GetDataEdit(SqlString)
+        SqlRe_Dateien = Artikel_SqlConnector.SqlConnector.GetDataEdit(SqlString)
         dt_Dateien = SqlRe_Dateien.DataTable
 
         ' Clearing DataSource first makes the grid rebuild its columns from the new table.
@@ -113,7 +113,7 @@ Public Class UGLDateiAuswahl
         SqlString = SqlString & " ORDER BY Datei"
 
         grdZipExe.DataSource = Nothing
-        grdZipExe.DataSource = SqlConnector.GetData(SqlString)
+        grdZipExe.DataSource = Artikel_SqlConnector.SqlConnector.GetData(SqlString)
 
         grdZipExe.Columns("ID").Visible = False
 
@@ -136,8 +136,8 @@ Public Class UGLDateiAuswahl
 
     Private Sub ListeLöschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListeLöschen.Click
 
-        If EvrovanMsgBox.Show("Liste aktualisieren und Verzeichnis neu einlesen", EvrovanMsgBoxStyle.YesNo _
-        , "aktualisieren", "Abbrechen") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Liste aktualisieren und Verzeichnis neu einlesen", EvrovanMsgBoxStyle.ButtonYesNo _
+        , "aktualisieren", "Abbrechen") = EvrovanMsgBoxResult.EvrovanYes Then
 
             ListeLöschenUndNeuEinlesen()
 
@@ -311,7 +311,7 @@ Public Class UGLDateiAuswahl
             End If
 
             EvrovanMsgBox.Show("Bitte wählen Sie die gewünschte UGL-Datei aus und ziehen diese dann mit der Maus (linke Maustaste gedrückt halten) in den rechten Bildschirm.",
-                            EvrovanMsgBoxStyle.Hint,
+                            EvrovanMsgBoxStyle.PictureInformation,
                             "",
                             "",
                             "GC_UGL_online",
@@ -375,7 +375,7 @@ Public Class UGLDateiAuswahl
         ' non-empty. The password is not selected into the grid. DateienAnzeigen reads it by ID.
         Dim SqlString = "SELECT ID,HKZ,FirmenNummer,FirmenBez as Firma, KundenNummer, Benutzer FROM Händler_DatanormOnline  WHERE ((FirmenNummer>=200067 AND FirmenNummer<=200071)  OR FirmenNummer=200063 OR FirmenNummer=200156) AND (isnull(Benutzer,'')<>'' AND isnull(Passwort,'')<>'')"
 
-        SqlRe_OnlineFirmen = SqlConnector.GetDataEdit(SqlString)
+        SqlRe_OnlineFirmen = Artikel_SqlConnector.SqlConnector.GetDataEdit(SqlString)
         grdWebFirmen.DataSource = SqlRe_OnlineFirmen.DataTable
 
         grdWebFirmen.Columns("ID").Visible = False
@@ -424,7 +424,7 @@ Public Class UGLDateiAuswahl
         m_SHKKundenNummer = UtilString.NZ(grdWebFirmen.SelectedRows(0).Cells("KundenNummer").Value)
         m_SHKBenutzerName = UtilString.NZ(grdWebFirmen.SelectedRows(0).Cells("Benutzer").Value)
         ' The password is fetched from the table by row ID, so it never sits in a grid column.
-        m_SHKPassWort = UtilString.NZ(SqlConnector.DLookUp("Passwort", "Händler_DatanormOnline", "ID=" & UtilInt.NZ(grdWebFirmen.SelectedRows(0).Cells("ID").Value)))
+        m_SHKPassWort = UtilString.NZ(Artikel_SqlConnector.SqlConnector.DLookUp("Passwort", "Händler_DatanormOnline", "ID=" & UtilInt.NZ(grdWebFirmen.SelectedRows(0).Cells("ID").Value)))
 
         grdDateienAnzeigen()
 
@@ -444,7 +444,7 @@ ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdWebFirmen.
 
         ' An empty name is reported. Otherwise only the local list is reread.
         If UtilString.IsStringLeer(UtilString.NZ(ZipExeDatei)) Then
-            EvrovanMsgBox.Show("Es wurde keine Datei ausgewählt", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Es wurde keine Datei ausgewählt", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 
@@ -455,7 +455,7 @@ ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdWebFirmen.
     Private Sub UGLDownErfolgreichMelden()
 
         Me.Cursor = Cursors.Default
-        EvrovanMsgBox.Show("Download erfolgreich", EvrovanMsgBoxStyle.OkOnly, "Information")
+        EvrovanMsgBox.Show("Download erfolgreich", EvrovanMsgBoxStyle.ButtonOKOnly, "Information")
 
     End Sub
 
@@ -464,7 +464,7 @@ ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdWebFirmen.
     ''' Me.Invoke so they run on the UI thread even when the callback does not. TransferAktiv is
     ''' cleared on every path, including exceptions, so the transfer button works again.
     ''' </summary>
-    Private Sub VerarbeitungNachDownload(ByVal clsWebDataOnline As Artikel_WebService.DatanormOnline _
+    Private Sub VerarbeitungNachDownload(ByVal clsWebDataOnline As Quatero.Artikel.Daten.Artikel_WebService.DatanormOnline _
                                          , ByVal SourceDatei As String _
                                          , ByVal TargetDatei As String)
 
@@ -483,7 +483,7 @@ ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdWebFirmen.
                 ' this warning.
                 If UtilInt.NumLeer(FileLen(SourceDatei)) _
                 OrElse Fix(UtilInt.NZ(FileLen(SourceDatei)) - UtilInt.NZ(grdWebDateien.Groesse)) > cnstHauptContainerOffline Then
-                    EvrovanMsgBox.Show("Achtung - Die Datei ist beim Laden möglicherweise beschädigt worden." & " Original auf Server: " & UtilInt.NZ(grdWebDateien.Groesse) & " Byte, Lokal nach Transfer: " & UtilInt.NZ(FileLen(SourceDatei)) & " Byte", EvrovanMsgBoxStyle.OkOnly)
+                    EvrovanMsgBox.Show("Achtung - Die Datei ist beim Laden möglicherweise beschädigt worden." & " Original auf Server: " & UtilInt.NZ(grdWebDateien.Groesse) & " Byte, Lokal nach Transfer: " & UtilInt.NZ(FileLen(SourceDatei)) & " Byte", EvrovanMsgBoxStyle.ButtonOKOnly)
                 End If
 
                 ' When the download folder and the import folder are the same, the file is already
@@ -508,7 +508,7 @@ ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdWebFirmen.
                 End If
 
             Else
-                EvrovanMsgBox.Show("Kein Downloadpfad, Dateiname oder Datanormpfad angegeben", EvrovanMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("Kein Downloadpfad, Dateiname oder Datanormpfad angegeben", EvrovanMsgBoxStyle.ButtonOKOnly)
             End If
             TransferAktiv = False
         Catch ex As Exception
@@ -524,17 +524,17 @@ ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdWebFirmen.
     Private Sub DateienLaden()
 
         If UtilString.IsStringLeer(grdWebDateien.Dateiname) Then
-            EvrovanMsgBox.Show("Es wurde keine Datei zum Laden ausgewählr", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Es wurde keine Datei zum Laden ausgewählr", EvrovanMsgBoxStyle.ButtonOKOnly)
             TransferAktiv = False
             Exit Sub
         End If
 
         DateienWarteAnzSetzen("Datei wird übertragen - bitte warten")
 
-        Dim WebService As Artikel_WebService
-        WebService = New Artikel_WebService
-        Dim ClsW As Artikel_WebService.DatanormOnline
-        ClsW = New Artikel_WebService.DatanormOnline(WebService)
+        Dim WebService As Quatero.Artikel.Daten.Artikel_WebService
+        WebService = New Quatero.Artikel.Daten.Artikel_WebService
+        Dim ClsW As Quatero.Artikel.Daten.Artikel_WebService.DatanormOnline
+        ClsW = New Quatero.Artikel.Daten.Artikel_WebService.DatanormOnline(WebService)
 
         ClsW.Datei_Name = UtilString.NZ(grdWebDateien.Dateiname)
         ClsW.Datei_URL = UtilString.NZ(grdWebDateien.Url)
@@ -579,7 +579,7 @@ ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdWebFirmen.
         Else
 
             If grdZipExe.SelectedRows.Count = 0 Then
-                EvrovanMsgBox.Show("Es wurde keine Datei ausgewählt", EvrovanMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("Es wurde keine Datei ausgewählt", EvrovanMsgBoxStyle.ButtonOKOnly)
                 Exit Sub
             End If
 
@@ -647,13 +647,13 @@ ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdWebFirmen.
     End Sub
 
     Private Sub VorgabenÖffnen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VorgabenÖffnen.Click
-        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Artikel, "Finden", True, Nothing, VorgabeBaumConfigFile.Standard)
+        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Artikel, "Finden", True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
         VorgabenVerwalten.globalVorgabenNachlesen()
     End Sub
 
     Dim m_grdZipExe_MouseDown As Boolean
 
-    Dim m_frmWarte As WarteFenster
+    Dim m_frmWarte As Utilities.WarteFenster
 
     Private Sub grdZipExe_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grdZipExe.MouseMove
 
@@ -761,10 +761,10 @@ ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdWebFirmen.
         Dim DateiName As String = grdGCDateien.SelectedRows(0).Cells("Dateiname").Value
 
         If EvrovanMsgBox.Show("Möchten Sie die Datei: " & DateiName & " von Ihrem System löschen" _
-                          , EvrovanMsgBoxStyle.YesNo Or EvrovanMsgBoxStyle.DefaultButton2 _
+                          , EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.DefaultButtonNo _
                           , "Datei löschen" _
                           , "Abbrechen" _
-                          , "UGL-Datei löschen") = EvrovanMsgBoxResult.Yes Then
+                          , "UGL-Datei löschen") = EvrovanMsgBoxResult.EvrovanYes Then
 
             ' Dateiname is used as the path exactly as stored. If no file exists there, nothing is
             ' deleted, but the list is still reread.
@@ -790,7 +790,7 @@ ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdWebFirmen.
     Private Sub btnAbbrechen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         ' UpdateSqlString
-        SqlConnector.RunSql("Update GC_Dateien SET Einspielen=0 WHERE ProgID='" & Replace(m_ProgID, "'", "''") & "'")
+        Artikel_SqlConnector.SqlConnector.RunSql("Update GC_Dateien SET Einspielen=0 WHERE ProgID='" & Replace(m_ProgID, "'", "''") & "'")
         Me.Close()
 
 

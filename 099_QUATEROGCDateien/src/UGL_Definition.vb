@@ -18,7 +18,7 @@ Public Class UGL_Definition
 	''' Evaluated once, when a UGL_Definition is constructed. An existing instance keeps this
 	''' value even if whatever GetProgId reads changes later.
 	''' </summary>
-	Public Property ProgID As String = GetProgId()
+	Public Property ProgID As String = Utilities.Artikel_GlobalVar.GetProgId()
 
 #End Region
 

@@ -34,7 +34,7 @@ Public Class UGL_InArtikelUGS_Einlesen
     Private Const S_U As Integer = &H800
 
 
-    Dim objArtikelUGS As New Quatero.Artikel.Daten.Sätze.ArtikelUGS_Verarbeiten
+    Dim objArtikelUGS As New Quatero.Artikel.Daten.Sätze.ArtikelUGS_Verarbeiten With {.opt_Sortierung = "ID"}
     Public Property HKZ As String
     Public Property OhneDateiAuswahl As Boolean = False
     Public Property TargetTable As String = "ArtikelUGS"
@@ -42,7 +42,7 @@ Public Class UGL_InArtikelUGS_Einlesen
     Public Property ImportCSV As Boolean = False
     Dim IsUGLModifizeiert As Boolean = False
     Dim Zeile As String
-    Dim m_ProgID As String = Artikel_GlobalVar.GetProgId
+    Dim m_ProgID As String = Utilities.Artikel_GlobalVar.GetProgId
     Public Property DateiName As String
     Public Property VorherLöschen As Boolean
     Public Property Kommission As String = ""
@@ -177,7 +177,7 @@ Public Class UGL_InArtikelUGS_Einlesen
 
                 objArtikelUGS.InitUgsSatz()
                 Neu = True
-                objArtikelUGS.LeseArt = Datenhandling_Tools.LeseArt.lsLaumnummer
+                objArtikelUGS.LeseArt = Datenhandling_Tools.LeseArt.LaumPosNummer
                 ' Str puts a leading space before a positive number, and Trim removes it. For
                 ' example 3 becomes " 3" and then "3". Reading and writing must produce the same
                 ' key.
@@ -189,7 +189,7 @@ Public Class UGL_InArtikelUGS_Einlesen
         Else
             Neu = True
             objArtikelUGS.InitUgsSatz()
-            objArtikelUGS.LeseArt = Datenhandling_Tools.LeseArt.lsLaumnummer
+            objArtikelUGS.LeseArt = Datenhandling_Tools.LeseArt.LaumPosNummer
             objArtikelUGS.LaumPosNummer = Trim(Str(FehlerhaftenSatzPosNummer))
             If objArtikelUGS.Lesen("") = False Then
                 Exit Sub
@@ -414,11 +414,11 @@ Public Class UGL_InArtikelUGS_Einlesen
         ' Neu is True only when an existing row was reread, so it is updated in place. Every other
         ' case inserts a new row.
         If Neu = True Then
-            objArtikelUGS.Schreiben(Quatero.Artikel.Daten.Sätze.Schreibart.sAUpdatingAkkuNichtLöschen)
+            objArtikelUGS.Schreiben(Quatero.Artikel.Daten.Sätze.Schreibart.Update)
 
         Else
 
-            objArtikelUGS.Schreiben(Quatero.Artikel.Daten.Sätze.Schreibart.sATabelleNeuen_AkkuNichtLöschen)
+            objArtikelUGS.Schreiben(Quatero.Artikel.Daten.Sätze.Schreibart.Anlegen)
         End If
 
         ' Stored only after the write, so the next POT line compares against this line's number.
@@ -508,7 +508,7 @@ Public Class UGL_InArtikelUGS_Einlesen
                             End If
                         Next
                     End If
-                    objArtikelUGS.Schreiben(Quatero.Artikel.Daten.Sätze.Schreibart.sATabelleNeuen_AkkuNichtLöschen)
+                    objArtikelUGS.Schreiben(Quatero.Artikel.Daten.Sätze.Schreibart.Anlegen)
 
                 End If
             End If
@@ -555,8 +555,8 @@ Public Class UGL_InArtikelUGS_Einlesen
         ' A new object is created per row because the collection keeps each instance. The ID of
         ' the last row positions the next read.
         If Laum_EinlesenInArtikelUGS() = True Then
-            objElem = New Quatero.Artikel.Daten.Sätze.ArtikelUGS_Verarbeiten
-            objElem.LeseArt = Quatero.Artikel.Daten.Datenhandling_Tools.LeseArt.lsErster_Nach_LaumNummer_Art
+            objElem = New Quatero.Artikel.Daten.Sätze.ArtikelUGS_Verarbeiten With {.opt_Sortierung = "ID"}
+            objElem.LeseArt = Quatero.Artikel.Daten.Datenhandling_Tools.LeseArt.Erster
             If objElem.Lesen("") = True Then
 
                 col_UGL.Clear()
@@ -567,8 +567,8 @@ Public Class UGL_InArtikelUGS_Einlesen
                     intID = objElem.ID
                     col_UGL.Add(objElem)
 
-                    objElem = New Quatero.Artikel.Daten.Sätze.ArtikelUGS_Verarbeiten
-                    objElem.LeseArt = Quatero.Artikel.Daten.Datenhandling_Tools.LeseArt.lsNächster_Nach_LaumNummer_Art
+                    objElem = New Quatero.Artikel.Daten.Sätze.ArtikelUGS_Verarbeiten With {.opt_Sortierung = "ID"}
+                    objElem.LeseArt = Quatero.Artikel.Daten.Datenhandling_Tools.LeseArt.Naechster
                     objElem.ID = intID
                 Loop While objElem.Lesen("") = True
             End If
@@ -646,7 +646,7 @@ Public Class UGL_InArtikelUGS_Einlesen
 
         ' Single quotes in the ProgID are doubled to keep the SQL string literal intact.
         strCmd = "SELECT * FROM GC_Dateien WHERE ProgID='" & Replace(m_ProgID, "'", "''") & "'"
-        rsDateien = Artikel_GlobalVar.SqlConnector.GetData(strCmd)
+        rsDateien = Utilities.Artikel_GlobalVar.SqlConnector.GetData(strCmd)
 
         If rsDateien.Rows.Count > 0 Or boOhneDateiname = True Then
             Dim boLöschen As Boolean
@@ -655,7 +655,7 @@ Public Class UGL_InArtikelUGS_Einlesen
             If OhneFrage Then
                 boLöschen = False
             Else
-                boLöschen = EvrovanMsgBox.Show("UGL Datei(en) nach dem Einspielen ... ", EvrovanMsgBoxStyle.MsgBoxYesNo, "Löschen", "nicht Löschen", "UGLEINLESEN", "Löschen", "Nach Einspielen der Datei ...") = EvrovanMsgBoxResult.MsgBoxResultYes
+                boLöschen = EvrovanMsgBox.Show("UGL Datei(en) nach dem Einspielen ... ", EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "nicht Löschen", "UGLEINLESEN", "Löschen", "Nach Einspielen der Datei ...") = EvrovanMsgBoxResult.EvrovanYes
             End If
 
             If boOhneDateiname = False Then

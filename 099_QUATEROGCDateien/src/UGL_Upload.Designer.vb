@@ -75,7 +75,7 @@ Partial Class UGL_Upload
     Me.grdWebFirmen.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn6)
     Me.grdWebFirmen.EvrovanDGVEditColumns = Nothing
     Me.grdWebFirmen.EvrovanDGVRegistryKey = "UGL_OnlineFirmen"
-    Me.grdWebFirmen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.All
+    Me.grdWebFirmen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
     Me.grdWebFirmen.TabIndex = 3
     Me.grdWebFirmen.Tag = "Online;"
     '
@@ -102,7 +102,7 @@ Partial Class UGL_Upload
     Me.Quell_Pfad_Suchen.Location = New System.Drawing.Point(421, 15)
     Me.Quell_Pfad_Suchen.Name = "Quell_Pfad_Suchen"
     Me.Quell_Pfad_Suchen.Size = New System.Drawing.Size(26, 24)
-    Me.Quell_Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Icon
+    Me.Quell_Pfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
     Me.Quell_Pfad_Suchen.EvrovanClickOnEnter = False
     Me.Quell_Pfad_Suchen.EvrovanImageKey = "OpenFolder"
     Me.Quell_Pfad_Suchen.TabIndex = 64
@@ -119,7 +119,7 @@ Partial Class UGL_Upload
     Me.Quell_GCPfad.EvrovanDataBoundProzentBox = False
     Me.Quell_GCPfad.EvrovanFormatEnabled = False
     Me.Quell_GCPfad.EvrovanFormatString = "#,##0.00"
-    Me.Quell_GCPfad.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Currency
+    Me.Quell_GCPfad.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
     Me.Quell_GCPfad.EvrovanOnFocusCursorOnTextEnd = False
     Me.Quell_GCPfad.EvrovanOnFocusTextSelected = False
     Me.Quell_GCPfad.EvrovanProzentAusgabeAktivieren = False
@@ -135,7 +135,7 @@ Partial Class UGL_Upload
     Me.Start.Location = New System.Drawing.Point(360, 258)
     Me.Start.Name = "Start"
     Me.Start.Size = New System.Drawing.Size(105, 32)
-    Me.Start.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Larger
+    Me.Start.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
     Me.Start.EvrovanClickOnEnter = False
     Me.Start.EvrovanImageKey = "OK"
     Me.Start.TabIndex = 66

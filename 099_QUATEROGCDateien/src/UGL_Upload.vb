@@ -34,14 +34,14 @@ Public Class UGL_Upload
         m_SHKKundenNummer = UtilString.NZ(grdWebFirmen.SelectedRows(0).Cells("KundenNummer").Value)
         m_SHKBenutzerName = UtilString.NZ(grdWebFirmen.SelectedRows(0).Cells("Benutzer").Value)
         ' Read straight from the table by row ID, because the grid holds no password column.
-        m_SHKPassWort = UtilString.NZ(SqlConnector.DLookUp("Passwort", "Händler_DatanormOnline", "ID=" & UtilInt.NZ(grdWebFirmen.SelectedRows(0).Cells("ID").Value)))
+        m_SHKPassWort = UtilString.NZ(Artikel_SqlConnector.SqlConnector.DLookUp("Passwort", "Händler_DatanormOnline", "ID=" & UtilInt.NZ(grdWebFirmen.SelectedRows(0).Cells("ID").Value)))
         StartEnabled()
         ' Reached from the grid load, so a preselected row with valid access data can offer to
         ' send at once; the form closes after that upload whether it succeeded or not.
         If Start.Enabled AndAlso grdWebFirmen.RowCount = 2 Then
-          UGLSenden = Basis.Forms.EvrovanMsgBox.Show("Soll die Datei jetzt versendet werden", Basis.Forms.EvrovanMsgBoxStyle.YesNo, "Datei senden", "Auswahl" _
+          UGLSenden = Basis.Forms.EvrovanMsgBox.Show("Soll die Datei jetzt versendet werden", Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Datei senden", "Auswahl" _
                                   , "Datei direkt senden")
-          If UGLSenden = Basis.Forms.EvrovanMsgBoxResult.Yes Then
+          If UGLSenden = Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
             DateiUpload()
             Me.Close()
           End If
@@ -71,7 +71,7 @@ Public Class UGL_Upload
     ' Only fixed supplier numbers with a non-empty user and password are listed, so the password
     ' lookup in ZugangsDatenSetzen finds a stored value for any listed row. The password is not
     ' selected here and never sits in the grid.
-    SqlRe_OnlineFirmen = SqlConnector.GetDataEdit("SELECT ID,HKZ,FirmenNummer,FirmenBez as Firma, KundenNummer, Benutzer" & _
+    SqlRe_OnlineFirmen = Artikel_SqlConnector.SqlConnector.GetDataEdit("SELECT ID,HKZ,FirmenNummer,FirmenBez as Firma, KundenNummer, Benutzer" & _
                          " FROM Händler_DatanormOnline " & _
                          " WHERE ((FirmenNummer>=200067 AND FirmenNummer<=200071) " & _
                          " OR FirmenNummer=200063 OR FirmenNummer=200156) " & _
@@ -114,12 +114,12 @@ Public Class UGL_Upload
     Datanorm = New Basis.Vorgaben.Artikel_Datanorm
     ' On a failed path test the settings dialog opens, settings are reloaded and an empty string
     ' is returned instead of a path.
-    If Not Datanorm.DatanormPfadTesten(Artikel.globalVorgaben.Datanorm_PfadClientServer, Artikel.globalVorgaben.Datanorm_PfadServer, False) Then
-      Basis.Vorgaben.VorgabeApp.OpenVorgabewerte(Basis.Vorgaben.VorgabeParentNode.Vorgabe, "Datanorm", True, Nothing, Nothing)
+    If Not Datanorm.DatanormPfadTesten(Artikel.VorgabenVerwalten.globalVorgaben.Datanorm_PfadClientServer, Artikel.VorgabenVerwalten.globalVorgaben.Datanorm_PfadServer, False) Then
+      Basis.Vorgaben.VorgabeApp.OpenVorgabewerte(Basis.Vorgaben.VorgabeParentNode.Artikel, "Datanorm", True, Nothing, Nothing)
       VorgabenVerwalten.globalVorgabenNachlesen()
       Return ""
     Else
-      PfadServer = Artikel.globalVorgaben.Datanorm_PfadClientServer
+      PfadServer = Artikel.VorgabenVerwalten.globalVorgaben.Datanorm_PfadClientServer
       If Not UtilString.IsStringLeer(PfadServer) Then
         If Not PfadServer.EndsWith("\") Then
           PfadServer &= "\"
@@ -147,12 +147,12 @@ Public Class UGL_Upload
     Dim PfadServer As String
     Dim Datanorm As Basis.Vorgaben.Artikel_Datanorm
     Datanorm = New Basis.Vorgaben.Artikel_Datanorm
-    If Not Datanorm.DatanormPfadTesten(Artikel.globalVorgaben.Datanorm_PfadClientServer, Artikel.globalVorgaben.Datanorm_PfadServer, False) Then
-      Basis.Vorgaben.VorgabeApp.OpenVorgabewerte(Basis.Vorgaben.VorgabeParentNode.Vorgabe, "Datanorm", True, Nothing, Nothing)
+    If Not Datanorm.DatanormPfadTesten(Artikel.VorgabenVerwalten.globalVorgaben.Datanorm_PfadClientServer, Artikel.VorgabenVerwalten.globalVorgaben.Datanorm_PfadServer, False) Then
+      Basis.Vorgaben.VorgabeApp.OpenVorgabewerte(Basis.Vorgaben.VorgabeParentNode.Artikel, "Datanorm", True, Nothing, Nothing)
       VorgabenVerwalten.globalVorgabenNachlesen()
       Return ""
     Else
-      PfadServer = Artikel.globalVorgaben.Datanorm_PfadClientServer
+      PfadServer = Artikel.VorgabenVerwalten.globalVorgaben.Datanorm_PfadClientServer
       If Not UtilString.IsStringLeer(PfadServer) Then
         If Not PfadServer.EndsWith("\") Then
           PfadServer &= "\"
@@ -174,21 +174,21 @@ Public Class UGL_Upload
   End Function
 
   Private Function DateiUpload()
-    Dim SHKDaten As Artikel_WebService
-    Dim Datenupload As Artikel_WebService.DatanormOnline
+    Dim SHKDaten As Quatero.Artikel.Daten.Artikel_WebService
+    Dim Datenupload As Quatero.Artikel.Daten.Artikel_WebService.DatanormOnline
     Dim DateinameImNetz As String
     If IO.File.Exists(Me.Quell_GCPfad.Text) Then
       ' Reloads the account from the currently selected row, so the upload always uses the
       ' selection at the moment of sending.
       ZugangsDatenSetzen()
-      SHKDaten = New Artikel_WebService
+      SHKDaten = New Quatero.Artikel.Daten.Artikel_WebService
       SHKDaten.DateiTyp = 1
       SHKDaten.FirmenNummer = m_FirmenNummer
       SHKDaten.SHKConnect_KdnR = m_SHKKundenNummer
       SHKDaten.SHKConnect_BenutzerName = UtilString.NZ(m_SHKBenutzerName)
       SHKDaten.SHKConnect_Passwort = UtilString.NZ(m_SHKPassWort)
 
-      Datenupload = New Artikel_WebService.DatanormOnline(SHKDaten)
+      Datenupload = New Quatero.Artikel.Daten.Artikel_WebService.DatanormOnline(SHKDaten)
       DateinameImNetz = DateiAufServerKopieren(Me.Quell_GCPfad.Text)
       Datenupload.Datei_Name = UtilString.NZ(DateinameImNetz)
       ' The copy in the shared folder is removed only after a successful upload; after a failure
@@ -197,14 +197,14 @@ Public Class UGL_Upload
         If IO.File.Exists(DateinameImNetz) Then
           IO.File.Delete(DateinameImNetz)
         End If
-        Basis.Forms.EvrovanMsgBox.Show("Die Datei: " & Me.Quell_GCPfad.Text & " wurde erfolgreich übermittelt", Basis.Forms.EvrovanMsgBoxStyle.OkOnly)
+        Basis.Forms.EvrovanMsgBox.Show("Die Datei: " & Me.Quell_GCPfad.Text & " wurde erfolgreich übermittelt", Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly)
         Return True
       Else
-        Basis.Forms.EvrovanMsgBox.Show("Die Datei: " & Me.Quell_GCPfad.Text & " wurde nicht übermittelt", Basis.Forms.EvrovanMsgBoxStyle.OkOnly)
+        Basis.Forms.EvrovanMsgBox.Show("Die Datei: " & Me.Quell_GCPfad.Text & " wurde nicht übermittelt", Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly)
         Return False
       End If
     Else
-      Basis.Forms.EvrovanMsgBox.Show("Die Datei: " & Me.Quell_GCPfad.Text & " konnte nicht gefunden werden", Basis.Forms.EvrovanMsgBoxStyle.OkOnly)
+      Basis.Forms.EvrovanMsgBox.Show("Die Datei: " & Me.Quell_GCPfad.Text & " konnte nicht gefunden werden", Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly)
     End If
     Return True
   End Function

@@ -10,6 +10,9 @@ Public Class KurzBriefTests
 
     Public Sub New(server As ServerFixture)
         Quatero.Basis.App.IsTest = True   ' the user comes from the program, not the Access host
+        ' Under Mono the RTF toolbar's start (ComboBox.SelectedText, no Arial font) throws in its Load;
+        ' unhandled, Mono would close every window.
+        AddHandler Application.ThreadException, Sub(s, e) Console.WriteLine(e.Exception.Message)
     End Sub
 
     Private Shared Function NeueAdresse(name1 As String, briefanrede As String) As Adresse
@@ -28,9 +31,7 @@ Public Class KurzBriefTests
         Dim adr = NeueAdresse("Kurzbrief Bau", "Sehr geehrter Herr Bau,")
         Dim briefID As Integer
         Using main As New frmKurzBriefMain(adr.Nummer, AdrGruppe.Kunde)
-            AddHandler main.Disposed, Sub() Console.WriteLine("DBGD " & Environment.StackTrace)
             main.Show()
-            Console.WriteLine("DBG " & main.IsDisposed & main.KurzBrief.IsDisposed & main.Controls.Count & " " & main.KurzBrief.Controls.Count & " " & String.Join(",", main.KurzBrief.Controls.Cast(Of Control).Select(Function(c) c.Name & ":" & c.Controls.Count)))
             main.Controls.Find("txtBetreff", True)(0).Text = "Angebot Dach"
             main.KurzBrief.InDBSpeichern()
             briefID = CInt(CType(main.BS_Brief.Current, DataRowView)("BriefID"))

@@ -1,0 +1,77 @@
+Imports System.IO
+Imports Quatero.Basis.Datenbank
+Imports quatero.Druckengine
+Imports Quatero.Regieauftrag.Datenzugriff
+Imports Xunit
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' The print engine on the SQL Server stand-in: form types and their templates as
+''' clsCreateFormulartyp stores them, and a small order printed through evrovanDruckengine as the
+''' front end calls it: the request is queued, the engine's timer hands it to List &amp; Label,
+''' whose stand-in writes the variables and rows it was given to the template's PDF file.
+''' </summary>
+Public Class DruckengineTests
+    Implements IClassFixture(Of ServerFixture), IDisposable
+
+    Private ReadOnly Ordner As String = Path.Combine(Path.GetTempPath(), "Druckengine" & Process.GetCurrentProcess().Id) & "/"
+
+    Public Sub New(server As ServerFixture)
+        Quatero.Basis.DataSets.clsDBConnect.SetDBConnectString(SqlConnect.ConnectionString)
+        DBConnect.SetDBConnectString(SqlConnect.ConnectionString)
+        Directory.CreateDirectory(Ordner & "FORMULAR")
+        File.WriteAllText(Ordner & "FORMULAR/Regie.lst", "")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(Ordner, True)
+    End Sub
+
+    Private Shared Sub Sql(text As String)
+        Using cmd As New SqlClient.SqlCommand(text, SqlConnect.GetSqlCon)
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EineRegierechnungGehtMitKopfKundeUndDrucktabelleAlsPdfAus()
+        Dim ziel = Ordner & "R-10.pdf"
+        clsCreateFormulartyp.CreateFormulartyp_TabellenPruefen(100, "Regie.Rechnung", 1, "1. Vorlage", "Regie.lst")
+        ' The program's paths are Windows paths (MONO_IOMAP lets them stand).
+        Sql("UPDATE Auftrag_Formular_Neu SET PDFDateinameMailVersand = '" & ziel.Replace("/", "\") & "' WHERE FormStatus = 100 AND FormNummer = 1")
+        Sql("INSERT INTO KleinteilKopf (Nummer, KundenNummer, Art, ErfassungsDatum, Vortext, SchlussText, Beschreibung, Vor_ExterneBemerkungDrucken, Leerzeilen, MwstDruck, MWST, VorherAnrufen, ZuHändenDrucken, Name1, Ort, Gruppe, Mareon_Mieterschaden, Mareon_Versicherungsfall) VALUES ('R-10', 7, 1, '2026-03-02', 'Wir berechnen', 'Danke', 'Heizung Keller', 0, 0, 0, 0.19, 0, 0, 'Firma Muster', 'Köln', 1, 0, 0)")
+        ' The print table as the front end fills it for its program instance before it calls the engine.
+        Sql("INSERT INTO tmpRegieDrucktabelle (ProgID, VorgangNr, LfdNr, SortID, Zeilentyp, ControlString, Position, Bezeichnung, Menge, Einheit, EP, GP, IsPaketPos, IsUnterPos) VALUES ('TEST', 'R-10', 1, 1, 0, '{}', '1', 'Thermostat', 3, 'Stk', 12.5, 37.5, 0, 0)")
+
+        Dim engine As New evrovanDruckengine With {.Datenpfad = Ordner, .LokalerPfad = Ordner}
+        engine.AusgabeRegievorgang("TEST", "R-10", 1, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.PDFExport, 100, 1, Nothing)
+        Dim bis = Date.Now.AddSeconds(60)
+        While Not File.Exists(ziel) AndAlso Date.Now < bis
+            Windows.Forms.Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+
+        ' The order's head and customer from KleinteilKopf, and the one line of the print table.
+        Dim text = File.ReadAllText(ziel)
+        Assert.Contains("Vortext=Wir berechnen", text)
+        Assert.Contains("Adresse1.Name1=Firma Muster", text)
+        Assert.Contains("AnzahlDatensätze=1", text)
+    End Sub
+
+    <Fact>
+    Public Sub EinFormulartypWirdMitVorlageUndSchachtAngelegtUndNurUmbenannt()
+        clsCreateFormulartyp.CreateFormulartyp_TabellenPruefen(5001, "Test.Formular", 1, "1. Vorlage", "Test.lst")
+        clsCreateFormulartyp.CreateFormulartyp_TabellenPruefen(5001, "Test.Formular neu", 1, "Erste Vorlage", "Anders.lst")
+
+        Dim typ = SqlConnect.GetData("SELECT Bezeichnung, Flags FROM Druck_Formulartypen WHERE FormTypID = 5001")
+        Assert.Equal({"Test.Formular neu", "56"}, {typ.Rows(0)(0).ToString, typ.Rows(0)(1).ToString})
+        ' The template keeps the format file of its first creation; only its name follows.
+        Dim vorlage = SqlConnect.GetData("SELECT Formatdatei, VorlagenBez FROM Auftrag_Formular_Neu WHERE FormStatus = 5001 AND FormNummer = 1")
+        Assert.Equal({"$Daten$FORMULAR\Test.lst", "Erste Vorlage"}, {vorlage.Rows(0)(0).ToString, vorlage.Rows(0)(1).ToString})
+        ' The two global tray rows (page 1, pages 2 on) are written once.
+        Dim schacht = SqlConnect.GetData("SELECT VonSeite, BisSeite FROM Auftrag_Formular_Druckerschacht_Neu WHERE RechnerName = '$GLOBAL$' AND FormStatus = 5001 AND FormNummer = 1 ORDER BY VonSeite")
+        Assert.Equal({"1-1", "2-99999"}, schacht.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString & "-" & r(1).ToString).ToArray())
+    End Sub
+
+End Class
