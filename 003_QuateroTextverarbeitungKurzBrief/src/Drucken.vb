@@ -46,9 +46,9 @@ Public Class Drucken
             ' 'AB''1'.
             Dim briefIdSql As String = "'" & Replace(BriefID, "'", "''") & "'"
 
-            ' Vorschau is the only switch between the two output modes, direkt and Datei. Both use
+            ' Vorschau is the only switch between the two output modes, Vorschau and Drucken. Both use
             ' the same data and project paths.
-            Dim rpt As New Quatero.Druckengine.clsDruckAllgemein(If(Vorschau, Quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.direkt, Quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Datei), App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
+            Dim rpt As New Quatero.Druckengine.clsDruckAllgemein(If(Vorschau, Quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, Quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
 
             ' The query returns one row per KurzBriefUser recipient of the letter. LEFT JOINs keep
             ' a recipient even without a project, address or Auftrag, and the missing columns come

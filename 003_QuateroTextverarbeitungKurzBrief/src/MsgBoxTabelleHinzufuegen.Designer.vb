@@ -92,7 +92,7 @@ Partial Class MsgBoxTabelleHinzufuegen
         Me.txtPixel.EvrovanDataBoundProzentBox = False
         Me.txtPixel.EvrovanFormatEnabled = False
         Me.txtPixel.EvrovanFormatString = "#0"
-        Me.txtPixel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.txtPixel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtPixel.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtPixel.EvrovanOnFocusTextSelected = False
         Me.txtPixel.EvrovanProzentAusgabeAktivieren = False
@@ -127,7 +127,7 @@ Partial Class MsgBoxTabelleHinzufuegen
         Me.btnOk.Location = New System.Drawing.Point(158, 165)
         Me.btnOk.Name = "btnOk"
         Me.btnOk.Size = New System.Drawing.Size(75, 23)
-        Me.btnOk.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.DefaultSize
+        Me.btnOk.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOk.EvrovanClickOnEnter = False
         Me.btnOk.EvrovanImageKey = Nothing
         Me.btnOk.TabIndex = 5
@@ -140,7 +140,7 @@ Partial Class MsgBoxTabelleHinzufuegen
         Me.btAbbrechen.Location = New System.Drawing.Point(239, 165)
         Me.btAbbrechen.Name = "btAbbrechen"
         Me.btAbbrechen.Size = New System.Drawing.Size(75, 23)
-        Me.btAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.DefaultSize
+        Me.btAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btAbbrechen.EvrovanClickOnEnter = False
         Me.btAbbrechen.EvrovanImageKey = Nothing
         Me.btAbbrechen.TabIndex = 4

@@ -64,7 +64,7 @@ Public Class MsgBoxTabelleHinzufuegen
     Private Sub SpaltenGroesseSpeichern()
         If IsNumeric(cmbSpalte.SelectedValue) AndAlso cmbSpalte.SelectedValue >= 0 Then
             ' IDs run 1..n in row order, so ID 3 is row index 2.
-            Spaltengroesse.Rows(cmbSpalte.SelectedValue - 1).SetField(Of Integer)("Breite", NZ(txtPixel.Text))
+            Spaltengroesse.Rows(cmbSpalte.SelectedValue - 1).SetField(Of Integer)("Breite", UtilInt.NZ(txtPixel.Text))
         End If
     End Sub
     Private Sub txtPixel_TextDurchEingabeGeaendert(sender As Object, e As EventArgs) Handles txtPixel.TextDurchEingabeGeaendert

@@ -58,7 +58,7 @@ Partial Class MsgBoxVorlageAnhaengen
         Me.btnAnhaengen.Location = New System.Drawing.Point(93, 75)
         Me.btnAnhaengen.Name = "btnAnhaengen"
         Me.btnAnhaengen.Size = New System.Drawing.Size(105, 32)
-        Me.btnAnhaengen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.medium
+        Me.btnAnhaengen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAnhaengen.EvrovanClickOnEnter = False
         Me.btnAnhaengen.EvrovanImageKey = Nothing
         Me.btnAnhaengen.TabIndex = 4
@@ -72,7 +72,7 @@ Partial Class MsgBoxVorlageAnhaengen
         Me.btnNeu.Location = New System.Drawing.Point(276, 75)
         Me.btnNeu.Name = "btnNeu"
         Me.btnNeu.Size = New System.Drawing.Size(105, 32)
-        Me.btnNeu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.medium
+        Me.btnNeu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnNeu.EvrovanClickOnEnter = False
         Me.btnNeu.EvrovanImageKey = Nothing
         Me.btnNeu.TabIndex = 5

@@ -87,7 +87,7 @@ Partial Class frmBriefGleicherBetreff
         Me.txtBetreff.EvrovanDataBoundProzentBox = False
         Me.txtBetreff.EvrovanFormatEnabled = False
         Me.txtBetreff.EvrovanFormatString = "#,##0.00"
-        Me.txtBetreff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.none
+        Me.txtBetreff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBetreff.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetreff.EvrovanOnFocusTextSelected = False
         Me.txtBetreff.EvrovanProzentAusgabeAktivieren = False
@@ -112,7 +112,7 @@ Partial Class frmBriefGleicherBetreff
         Me.dtpAnlageDatumVon.Location = New System.Drawing.Point(83, 47)
         Me.dtpAnlageDatumVon.Name = "dtpAnlageDatumVon"
         Me.dtpAnlageDatumVon.Size = New System.Drawing.Size(121, 20)
-        Me.dtpAnlageDatumVon.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.none
+        Me.dtpAnlageDatumVon.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Standard
         Me.dtpAnlageDatumVon.TabIndex = 56
         Me.dtpAnlageDatumVon.Value = New Date(2020, 6, 12, 0, 0, 0, 0)
         Me.dtpAnlageDatumVon.ValueChangedCallback = Nothing
@@ -124,7 +124,7 @@ Partial Class frmBriefGleicherBetreff
         Me.dtpAnlageDatumBis.Location = New System.Drawing.Point(226, 47)
         Me.dtpAnlageDatumBis.Name = "dtpAnlageDatumBis"
         Me.dtpAnlageDatumBis.Size = New System.Drawing.Size(121, 20)
-        Me.dtpAnlageDatumBis.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.none
+        Me.dtpAnlageDatumBis.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Standard
         Me.dtpAnlageDatumBis.TabIndex = 57
         Me.dtpAnlageDatumBis.Value = New Date(2020, 6, 12, 0, 0, 0, 0)
         Me.dtpAnlageDatumBis.ValueChangedCallback = Nothing
@@ -196,7 +196,7 @@ Partial Class frmBriefGleicherBetreff
         Me.grdBriefe.EvrovanDGVEditColumns = Nothing
         Me.grdBriefe.EvrovanDGVNoCellMoveInEditModeOnEnter = True
         Me.grdBriefe.EvrovanDGVRegistryKey = "gridBriefBetreffSuche"
-        Me.grdBriefe.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.none
+        Me.grdBriefe.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdBriefe.TabIndex = 1
         '
         'bNavBriefe
@@ -364,7 +364,7 @@ Partial Class frmBriefGleicherBetreff
         Me.Name = "frmBriefGleicherBetreff"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.none
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.Text = "Briefe nach Betreff"
         Me.gbEingrenzung.ResumeLayout(False)
         Me.gbEingrenzung.PerformLayout()

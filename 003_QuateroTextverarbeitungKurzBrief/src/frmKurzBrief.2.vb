@@ -25,15 +25,15 @@ Partial Public Class frmKurzBrief
             ' The first entry of CBGruppe means customers (group 1). Any other entry means
             ' Sonstige (group 4).
             If CBGruppe.SelectedIndex = 0 Then
-                adr = adr.Suchen(AdrGruppe.Kunden)
+                adr = adr.Suchen(AdrGruppe.Kunde)
                 AdrGr = 1
             Else
-                adr = adr.Suchen(AdrGruppe.Sonstige)
+                adr = adr.Suchen(AdrGruppe.Personal)
                 AdrGr = 4
             End If
         Else
             adr.Nummer = AdrNr
-            adr.Gruppe = IIf(CBGruppe.SelectedIndex = 0, AdrGruppe.Kunden, AdrGruppe.Sonstige)
+            adr.Gruppe = IIf(CBGruppe.SelectedIndex = 0, AdrGruppe.Kunde, AdrGruppe.Personal)
             adr.Nachlesen()
         End If
         ' Suchen may return Nothing, and then every field keeps its value.
@@ -132,11 +132,11 @@ Partial Public Class frmKurzBrief
         End If
     End Sub
 
-    Private Sub cmdAdrSuchen_Click_1(sender As Object, e As EventArgs)
+    Private Sub cmdAdrSuchen_Click_1(sender As Object, e As EventArgs) Handles cmdAdrSuchen.Click
         adrSuchenFormat()
     End Sub
 
-    Private Sub lbl1_Click(sender As Object, e As EventArgs)
+    Private Sub lbl1_Click(sender As Object, e As EventArgs) Handles lbl1.Click, cmdAusblenden.Click
         lbl1Click()
     End Sub
 
@@ -197,7 +197,7 @@ Partial Public Class frmKurzBrief
         End If
     End Sub
 
-    Private Sub lbl2_Click(sender As Object, e As EventArgs)
+    Private Sub lbl2_Click(sender As Object, e As EventArgs) Handles lbl2.Click, cmdAusblenden2.Click
         lbl2Click()
     End Sub
 
@@ -227,7 +227,7 @@ Partial Public Class frmKurzBrief
         End If
     End Sub
 
-    Private Sub cmdDrucken_Click(sender As Object, e As EventArgs)
+    Private Sub cmdDrucken_Click(sender As Object, e As EventArgs) Handles cmdDrucken.Click
 
         ' Without a letter ID there is nothing to print.
         If txtID.Text = "" Then
@@ -291,7 +291,7 @@ Partial Public Class frmKurzBrief
         RefreshFelder()
     End Sub
 
-    Private Sub cmdVorschau_Click(sender As Object, e As EventArgs)
+    Private Sub cmdVorschau_Click(sender As Object, e As EventArgs) Handles cmdVorschau.Click
         ' Saves first, so the preview reads the current text from the database. Preview errors
         ' only go to debug output.
         InDBSpeichern()
@@ -318,7 +318,7 @@ Partial Public Class frmKurzBrief
             Dim m_dbCmd As SqlCommand = CreateSqlCommand()
             Dim myInze As String
             ' nVorschau decides preview or printer output for every document added to DD.
-            Dim DD As New clsDruckAllgemein(IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Preview, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Printer), ProgPfad.DatenPfad, ProgPfad.LokalerPfad)
+            Dim DD As New clsDruckAllgemein(IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
             ' CONVERT style 104 gives dd.mm.yyyy, exactly ten characters for nvarchar(10). The
             ' LEFT JOINs keep the letter row even without project, order or customer, and those
             ' columns are then DBNull. Suchname is only filled for customers, because the join
@@ -445,9 +445,9 @@ Partial Public Class frmKurzBrief
                 myUserSet.Tables(0).ImportRow(m_Adrr)
                 ' Falls back to the generic salutation when the address has none or an empty one.
                 ' The lookup is keyed on this row's KundenNr.
-                If Not IsDBNull(DLookUp("Briefanrede", "Adressen", "[Nummer] = " & m_Adrr("KundenNr"))) AndAlso
-                   DLookUp("Briefanrede", "Adressen", "[Nummer] = " & m_Adrr("KundenNr")) <> "" Then
-                    myBriefanrede = DLookUp("Briefanrede", "Adressen", "[Nummer] = " & m_Adrr("KundenNr"))
+                If Not IsDBNull(SqlConnector.DLookUp("Briefanrede", "Adressen", "[Nummer] = " & m_Adrr("KundenNr"))) AndAlso
+                   SqlConnector.DLookUp("Briefanrede", "Adressen", "[Nummer] = " & m_Adrr("KundenNr")) <> "" Then
+                    myBriefanrede = SqlConnector.DLookUp("Briefanrede", "Adressen", "[Nummer] = " & m_Adrr("KundenNr"))
                 End If
 
                 Dim Name1 As String = ""

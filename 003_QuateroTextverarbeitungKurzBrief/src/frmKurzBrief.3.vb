@@ -22,7 +22,7 @@ Partial Public Class frmKurzBrief
             ' archive setting is inactive.
             If ELOArchivierungFragen Then
                 'Abfrage ob man archivieren will?
-                If EvrovanMsgBox.Show("Möchten Sie das aktuelle Dokument archivieren?", EvrovanMsgBoxStyle.YesNo, "Archivieren", "Nicht archivieren", "ELO Bestätigung") = EvrovanMsgBoxResult.Yes Then
+                If EvrovanMsgBox.Show("Möchten Sie das aktuelle Dokument archivieren?", EvrovanMsgBoxStyle.ButtonYesNo, "Archivieren", "Nicht archivieren", "ELO Bestätigung") = EvrovanMsgBoxResult.EvrovanYes Then
                     arch = True
                 Else
                     arch = False
@@ -170,6 +170,7 @@ Partial Public Class frmKurzBrief
         Dim tmpID As String = txtID.Text
         Dim briefID As String = ""
         UserID = txtUserID.Text
+        FelderSchreiben(Me)
         ' The recipient grid stays collapsed during the save and only opens again further down
         ' when it has more than one row.
         m_FrmKurzbriefMain.UserGridCollapsed = True
@@ -344,7 +345,7 @@ Partial Public Class frmKurzBrief
         SpeichernClick = False
 
     End Sub
-    Public Sub cmdSpeichern_Click(sender As Object, e As EventArgs)
+    Public Sub cmdSpeichern_Click(sender As Object, e As EventArgs) Handles cmdSpeichern.Click
 
 
         InDBSpeichern()
@@ -429,7 +430,7 @@ Partial Public Class frmKurzBrief
             FelderSperren()
         End If
     End Sub
-    Public Sub cmdBearbeiten_Click(sender As Object, e As EventArgs)
+    Public Sub cmdBearbeiten_Click(sender As Object, e As EventArgs) Handles cmdBearbeiten.Click
         FelderBearbeiten()
     End Sub
     Public Sub Anlegen()

@@ -167,7 +167,7 @@ Partial Class frmKurzBrief
         Me.cmdSignatur.Location = New System.Drawing.Point(870, 18)
         Me.cmdSignatur.Name = "cmdSignatur"
         Me.cmdSignatur.Size = New System.Drawing.Size(26, 24)
-        Me.cmdSignatur.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.small
+        Me.cmdSignatur.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdSignatur.EvrovanClickOnEnter = False
         Me.cmdSignatur.EvrovanImageKey = Nothing
         Me.cmdSignatur.TabIndex = 722
@@ -208,7 +208,7 @@ Partial Class frmKurzBrief
         Me.cmdVorlage.Location = New System.Drawing.Point(604, 18)
         Me.cmdVorlage.Name = "cmdVorlage"
         Me.cmdVorlage.Size = New System.Drawing.Size(26, 24)
-        Me.cmdVorlage.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.small
+        Me.cmdVorlage.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdVorlage.EvrovanClickOnEnter = False
         Me.cmdVorlage.EvrovanImageKey = Nothing
         Me.cmdVorlage.TabIndex = 76
@@ -298,7 +298,7 @@ Partial Class frmKurzBrief
         Me.txtName3.EvrovanDataBoundProzentBox = False
         Me.txtName3.EvrovanFormatEnabled = False
         Me.txtName3.EvrovanFormatString = "#,##0.00"
-        Me.txtName3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txtName3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtName3.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtName3.EvrovanOnFocusTextSelected = False
         Me.txtName3.EvrovanProzentAusgabeAktivieren = False
@@ -325,7 +325,7 @@ Partial Class frmKurzBrief
         Me.txtGruppe.EvrovanDataBoundProzentBox = False
         Me.txtGruppe.EvrovanFormatEnabled = False
         Me.txtGruppe.EvrovanFormatString = "#,##0.00"
-        Me.txtGruppe.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txtGruppe.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtGruppe.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGruppe.EvrovanOnFocusTextSelected = False
         Me.txtGruppe.EvrovanProzentAusgabeAktivieren = False
@@ -418,7 +418,7 @@ Partial Class frmKurzBrief
         Me.SBGrid.EvrovanDGVDefaultColumns.Add(DataGridViewCellStyle14)
         Me.SBGrid.EvrovanDGVEditColumns = Nothing
         Me.SBGrid.EvrovanDGVRegistryKey = ""
-        Me.SBGrid.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.none
+        Me.SBGrid.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.SBGrid.EvrovanDGVStyle = True
         Me.SBGrid.TabIndex = 737
         Me.SBGrid.Visible = False
@@ -433,7 +433,7 @@ Partial Class frmKurzBrief
         Me.txteMail.EvrovanDataBoundProzentBox = False
         Me.txteMail.EvrovanFormatEnabled = False
         Me.txteMail.EvrovanFormatString = "#,##0.00"
-        Me.txteMail.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txteMail.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txteMail.EvrovanOnFocusCursorOnTextEnd = False
         Me.txteMail.EvrovanOnFocusTextSelected = False
         Me.txteMail.EvrovanProzentAusgabeAktivieren = False
@@ -471,7 +471,7 @@ Partial Class frmKurzBrief
         Me.txtTel.EvrovanDataBoundProzentBox = False
         Me.txtTel.EvrovanFormatEnabled = False
         Me.txtTel.EvrovanFormatString = "#,##0.00"
-        Me.txtTel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txtTel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtTel.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtTel.EvrovanOnFocusTextSelected = False
         Me.txtTel.EvrovanProzentAusgabeAktivieren = False
@@ -499,7 +499,7 @@ Partial Class frmKurzBrief
         Me.txtFax.EvrovanDataBoundProzentBox = False
         Me.txtFax.EvrovanFormatEnabled = False
         Me.txtFax.EvrovanFormatString = "#,##0.00"
-        Me.txtFax.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txtFax.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtFax.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFax.EvrovanOnFocusTextSelected = False
         Me.txtFax.EvrovanProzentAusgabeAktivieren = False
@@ -563,7 +563,7 @@ Partial Class frmKurzBrief
         Me.txtID.EvrovanDataBoundProzentBox = False
         Me.txtID.EvrovanFormatEnabled = False
         Me.txtID.EvrovanFormatString = "#,##0.00"
-        Me.txtID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txtID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtID.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtID.EvrovanOnFocusTextSelected = False
         Me.txtID.EvrovanProzentAusgabeAktivieren = False
@@ -593,7 +593,7 @@ Partial Class frmKurzBrief
         Me.txtBestellVorgang.EvrovanDataBoundProzentBox = False
         Me.txtBestellVorgang.EvrovanFormatEnabled = False
         Me.txtBestellVorgang.EvrovanFormatString = "#,##0.00"
-        Me.txtBestellVorgang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txtBestellVorgang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBestellVorgang.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBestellVorgang.EvrovanOnFocusTextSelected = False
         Me.txtBestellVorgang.EvrovanProzentAusgabeAktivieren = False
@@ -613,7 +613,7 @@ Partial Class frmKurzBrief
         Me.txtProjektVorgang.EvrovanDataBoundProzentBox = False
         Me.txtProjektVorgang.EvrovanFormatEnabled = False
         Me.txtProjektVorgang.EvrovanFormatString = "#,##0.00"
-        Me.txtProjektVorgang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txtProjektVorgang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtProjektVorgang.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtProjektVorgang.EvrovanOnFocusTextSelected = False
         Me.txtProjektVorgang.EvrovanProzentAusgabeAktivieren = False
@@ -633,7 +633,7 @@ Partial Class frmKurzBrief
         Me.txtRegieVorgang.EvrovanDataBoundProzentBox = False
         Me.txtRegieVorgang.EvrovanFormatEnabled = False
         Me.txtRegieVorgang.EvrovanFormatString = "#,##0.00"
-        Me.txtRegieVorgang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txtRegieVorgang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtRegieVorgang.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRegieVorgang.EvrovanOnFocusTextSelected = False
         Me.txtRegieVorgang.EvrovanProzentAusgabeAktivieren = False
@@ -653,7 +653,7 @@ Partial Class frmKurzBrief
         Me.txtKundenNr.EvrovanDataBoundProzentBox = False
         Me.txtKundenNr.EvrovanFormatEnabled = False
         Me.txtKundenNr.EvrovanFormatString = "#,##0.00"
-        Me.txtKundenNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txtKundenNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtKundenNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtKundenNr.EvrovanOnFocusTextSelected = False
         Me.txtKundenNr.EvrovanProzentAusgabeAktivieren = False
@@ -672,7 +672,7 @@ Partial Class frmKurzBrief
         Me.txtzuHänden.EvrovanDataBoundProzentBox = False
         Me.txtzuHänden.EvrovanFormatEnabled = False
         Me.txtzuHänden.EvrovanFormatString = "#,##0.00"
-        Me.txtzuHänden.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txtzuHänden.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtzuHänden.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtzuHänden.EvrovanOnFocusTextSelected = False
         Me.txtzuHänden.EvrovanProzentAusgabeAktivieren = False
@@ -686,7 +686,7 @@ Partial Class frmKurzBrief
         Me.cmdAdrSuchen.Location = New System.Drawing.Point(424, 16)
         Me.cmdAdrSuchen.Name = "cmdAdrSuchen"
         Me.cmdAdrSuchen.Size = New System.Drawing.Size(31, 23)
-        Me.cmdAdrSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.thin
+        Me.cmdAdrSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdAdrSuchen.EvrovanClickOnEnter = False
         Me.cmdAdrSuchen.EvrovanImageKey = Nothing
         Me.cmdAdrSuchen.TabIndex = 600
@@ -713,7 +713,7 @@ Partial Class frmKurzBrief
         Me.txtLand.EvrovanDataBoundProzentBox = False
         Me.txtLand.EvrovanFormatEnabled = False
         Me.txtLand.EvrovanFormatString = "#,##0.00"
-        Me.txtLand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txtLand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtLand.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtLand.EvrovanOnFocusTextSelected = False
         Me.txtLand.EvrovanProzentAusgabeAktivieren = False
@@ -732,7 +732,7 @@ Partial Class frmKurzBrief
         Me.txtOrt.EvrovanDataBoundProzentBox = False
         Me.txtOrt.EvrovanFormatEnabled = False
         Me.txtOrt.EvrovanFormatString = "#,##0.00"
-        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtOrt.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtOrt.EvrovanOnFocusTextSelected = False
         Me.txtOrt.EvrovanProzentAusgabeAktivieren = False
@@ -760,7 +760,7 @@ Partial Class frmKurzBrief
         Me.txtPLZ.EvrovanDataBoundProzentBox = False
         Me.txtPLZ.EvrovanFormatEnabled = False
         Me.txtPLZ.EvrovanFormatString = "#,##0.00"
-        Me.txtPLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txtPLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtPLZ.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtPLZ.EvrovanOnFocusTextSelected = False
         Me.txtPLZ.EvrovanProzentAusgabeAktivieren = False
@@ -788,7 +788,7 @@ Partial Class frmKurzBrief
         Me.txtStraße.EvrovanDataBoundProzentBox = False
         Me.txtStraße.EvrovanFormatEnabled = False
         Me.txtStraße.EvrovanFormatString = "#,##0.00"
-        Me.txtStraße.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txtStraße.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtStraße.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtStraße.EvrovanOnFocusTextSelected = False
         Me.txtStraße.EvrovanProzentAusgabeAktivieren = False
@@ -816,7 +816,7 @@ Partial Class frmKurzBrief
         Me.txtName2.EvrovanDataBoundProzentBox = False
         Me.txtName2.EvrovanFormatEnabled = False
         Me.txtName2.EvrovanFormatString = "#,##0.00"
-        Me.txtName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txtName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtName2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtName2.EvrovanOnFocusTextSelected = False
         Me.txtName2.EvrovanProzentAusgabeAktivieren = False
@@ -844,7 +844,7 @@ Partial Class frmKurzBrief
         Me.txtName1.EvrovanDataBoundProzentBox = False
         Me.txtName1.EvrovanFormatEnabled = False
         Me.txtName1.EvrovanFormatString = "#,##0.00"
-        Me.txtName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txtName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtName1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtName1.EvrovanOnFocusTextSelected = False
         Me.txtName1.EvrovanProzentAusgabeAktivieren = False
@@ -881,7 +881,7 @@ Partial Class frmKurzBrief
         Me.txtAnrede.EvrovanDataBoundProzentBox = False
         Me.txtAnrede.EvrovanFormatEnabled = False
         Me.txtAnrede.EvrovanFormatString = "#,##0.00"
-        Me.txtAnrede.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txtAnrede.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtAnrede.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAnrede.EvrovanOnFocusTextSelected = False
         Me.txtAnrede.EvrovanProzentAusgabeAktivieren = False
@@ -900,7 +900,7 @@ Partial Class frmKurzBrief
         Me.txtUserID.EvrovanDataBoundProzentBox = False
         Me.txtUserID.EvrovanFormatEnabled = False
         Me.txtUserID.EvrovanFormatString = "#,##0.00"
-        Me.txtUserID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txtUserID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtUserID.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtUserID.EvrovanOnFocusTextSelected = False
         Me.txtUserID.EvrovanProzentAusgabeAktivieren = False
@@ -1048,7 +1048,7 @@ Partial Class frmKurzBrief
         Me.txtSachbearbeiter.EvrovanDataBoundProzentBox = False
         Me.txtSachbearbeiter.EvrovanFormatEnabled = False
         Me.txtSachbearbeiter.EvrovanFormatString = "#,##0.00"
-        Me.txtSachbearbeiter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txtSachbearbeiter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtSachbearbeiter.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSachbearbeiter.EvrovanOnFocusTextSelected = False
         Me.txtSachbearbeiter.EvrovanProzentAusgabeAktivieren = False
@@ -1065,7 +1065,7 @@ Partial Class frmKurzBrief
         Me.cmdAusblenden2.Location = New System.Drawing.Point(846, -1)
         Me.cmdAusblenden2.Name = "cmdAusblenden2"
         Me.cmdAusblenden2.Size = New System.Drawing.Size(18, 21)
-        Me.cmdAusblenden2.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.thin
+        Me.cmdAusblenden2.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdAusblenden2.EvrovanClickOnEnter = False
         Me.cmdAusblenden2.EvrovanImageKey = Nothing
         Me.cmdAusblenden2.TabIndex = 501
@@ -1084,7 +1084,7 @@ Partial Class frmKurzBrief
         Me.txtIZeichen.EvrovanDataBoundProzentBox = False
         Me.txtIZeichen.EvrovanFormatEnabled = False
         Me.txtIZeichen.EvrovanFormatString = "#,##0.00"
-        Me.txtIZeichen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txtIZeichen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtIZeichen.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtIZeichen.EvrovanOnFocusTextSelected = False
         Me.txtIZeichen.EvrovanProzentAusgabeAktivieren = False
@@ -1103,7 +1103,7 @@ Partial Class frmKurzBrief
         Me.txtUZeichen.EvrovanDataBoundProzentBox = False
         Me.txtUZeichen.EvrovanFormatEnabled = False
         Me.txtUZeichen.EvrovanFormatString = "#,##0.00"
-        Me.txtUZeichen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txtUZeichen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtUZeichen.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtUZeichen.EvrovanOnFocusTextSelected = False
         Me.txtUZeichen.EvrovanProzentAusgabeAktivieren = False
@@ -1158,7 +1158,7 @@ Partial Class frmKurzBrief
         Me.txtBetreff.EvrovanDataBoundProzentBox = False
         Me.txtBetreff.EvrovanFormatEnabled = False
         Me.txtBetreff.EvrovanFormatString = "#,##0.00"
-        Me.txtBetreff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.value
+        Me.txtBetreff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBetreff.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetreff.EvrovanOnFocusTextSelected = False
         Me.txtBetreff.EvrovanProzentAusgabeAktivieren = False
@@ -1173,7 +1173,7 @@ Partial Class frmKurzBrief
         Me.evrovan.Location = New System.Drawing.Point(357, 671)
         Me.evrovan.Name = "evrovan"
         Me.evrovan.Size = New System.Drawing.Size(26, 24)
-        Me.evrovan.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.small
+        Me.evrovan.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.evrovan.EvrovanClickOnEnter = False
         Me.evrovan.EvrovanImageKey = Nothing
         Me.evrovan.TabIndex = 24
@@ -1198,7 +1198,7 @@ Partial Class frmKurzBrief
         Me.cmdFunktionen.Location = New System.Drawing.Point(20, 669)
         Me.cmdFunktionen.Name = "cmdFunktionen"
         Me.cmdFunktionen.Size = New System.Drawing.Size(105, 23)
-        Me.cmdFunktionen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.thin
+        Me.cmdFunktionen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdFunktionen.EvrovanClickOnEnter = False
         Me.cmdFunktionen.EvrovanImageKey = ""
         Me.cmdFunktionen.TabIndex = 22
@@ -1214,7 +1214,7 @@ Partial Class frmKurzBrief
         Me.cmdVorschau.Location = New System.Drawing.Point(687, 669)
         Me.cmdVorschau.Name = "cmdVorschau"
         Me.cmdVorschau.Size = New System.Drawing.Size(105, 32)
-        Me.cmdVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.big
+        Me.cmdVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.cmdVorschau.EvrovanClickOnEnter = False
         Me.cmdVorschau.EvrovanImageKey = "Vorschau"
         Me.cmdVorschau.TabIndex = 25
@@ -1228,7 +1228,7 @@ Partial Class frmKurzBrief
         Me.cmdSpeichern.Location = New System.Drawing.Point(435, 669)
         Me.cmdSpeichern.Name = "cmdSpeichern"
         Me.cmdSpeichern.Size = New System.Drawing.Size(75, 23)
-        Me.cmdSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.thin
+        Me.cmdSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdSpeichern.EvrovanClickOnEnter = False
         Me.cmdSpeichern.EvrovanImageKey = Nothing
         Me.cmdSpeichern.TabIndex = 503
@@ -1242,7 +1242,7 @@ Partial Class frmKurzBrief
         Me.cmdBearbeiten.Location = New System.Drawing.Point(412, 669)
         Me.cmdBearbeiten.Name = "cmdBearbeiten"
         Me.cmdBearbeiten.Size = New System.Drawing.Size(75, 23)
-        Me.cmdBearbeiten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.thin
+        Me.cmdBearbeiten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdBearbeiten.EvrovanClickOnEnter = False
         Me.cmdBearbeiten.EvrovanImageKey = Nothing
         Me.cmdBearbeiten.TabIndex = 502
@@ -1257,7 +1257,7 @@ Partial Class frmKurzBrief
         Me.cmdAusblenden.Location = New System.Drawing.Point(850, 10)
         Me.cmdAusblenden.Name = "cmdAusblenden"
         Me.cmdAusblenden.Size = New System.Drawing.Size(18, 21)
-        Me.cmdAusblenden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.thin
+        Me.cmdAusblenden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdAusblenden.EvrovanClickOnEnter = False
         Me.cmdAusblenden.EvrovanImageKey = Nothing
         Me.cmdAusblenden.TabIndex = 500
@@ -1274,7 +1274,7 @@ Partial Class frmKurzBrief
         Me.cmdDrucken.Location = New System.Drawing.Point(798, 669)
         Me.cmdDrucken.Name = "cmdDrucken"
         Me.cmdDrucken.Size = New System.Drawing.Size(105, 32)
-        Me.cmdDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.big
+        Me.cmdDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.cmdDrucken.EvrovanClickOnEnter = False
         Me.cmdDrucken.EvrovanImageKey = "Drucken"
         Me.cmdDrucken.TabIndex = 26
@@ -1288,7 +1288,7 @@ Partial Class frmKurzBrief
         Me.EvrovanButton1.Location = New System.Drawing.Point(183, 669)
         Me.EvrovanButton1.Name = "EvrovanButton1"
         Me.EvrovanButton1.Size = New System.Drawing.Size(45, 23)
-        Me.EvrovanButton1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.thin
+        Me.EvrovanButton1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.EvrovanButton1.EvrovanClickOnEnter = False
         Me.EvrovanButton1.EvrovanImageKey = Nothing
         Me.EvrovanButton1.TabIndex = 506

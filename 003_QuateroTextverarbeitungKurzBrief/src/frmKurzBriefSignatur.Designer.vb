@@ -83,7 +83,7 @@ Partial Class frmKurzBriefSignatur
         Me.cmdNeu.Location = New System.Drawing.Point(12, 482)
         Me.cmdNeu.Name = "cmdNeu"
         Me.cmdNeu.Size = New System.Drawing.Size(26, 24)
-        Me.cmdNeu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.cmdNeu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.cmdNeu.EvrovanClickOnEnter = False
         Me.cmdNeu.EvrovanImageKey = Nothing
         Me.cmdNeu.TabIndex = 1
@@ -123,7 +123,7 @@ Partial Class frmKurzBriefSignatur
         Me.UserIDName.EvrovanDataBoundProzentBox = False
         Me.UserIDName.EvrovanFormatEnabled = False
         Me.UserIDName.EvrovanFormatString = "#,##0.00"
-        Me.UserIDName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.UserIDName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.UserIDName.EvrovanOnFocusCursorOnTextEnd = False
         Me.UserIDName.EvrovanProzentAusgabeAktivieren = False
         Me.UserIDName.EvrovanProzentText = "0,00000"
@@ -146,7 +146,7 @@ Partial Class frmKurzBriefSignatur
         Me.txtUserID.EvrovanDataBoundProzentBox = False
         Me.txtUserID.EvrovanFormatEnabled = False
         Me.txtUserID.EvrovanFormatString = "#,##0.00"
-        Me.txtUserID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtUserID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUserID.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtUserID.EvrovanProzentAusgabeAktivieren = False
         Me.txtUserID.EvrovanProzentText = "0,00000"
@@ -189,7 +189,7 @@ Partial Class frmKurzBriefSignatur
         Me.cmdSpeichern.Location = New System.Drawing.Point(372, 483)
         Me.cmdSpeichern.Name = "cmdSpeichern"
         Me.cmdSpeichern.Size = New System.Drawing.Size(75, 23)
-        Me.cmdSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+        Me.cmdSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.cmdSpeichern.EvrovanClickOnEnter = False
         Me.cmdSpeichern.EvrovanImageKey = Nothing
         Me.cmdSpeichern.TabIndex = 7
@@ -205,7 +205,7 @@ Partial Class frmKurzBriefSignatur
         Me.SignaturBezeichnung.EvrovanDataBoundProzentBox = False
         Me.SignaturBezeichnung.EvrovanFormatEnabled = False
         Me.SignaturBezeichnung.EvrovanFormatString = "#,##0.00"
-        Me.SignaturBezeichnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.SignaturBezeichnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.SignaturBezeichnung.EvrovanOnFocusCursorOnTextEnd = False
         Me.SignaturBezeichnung.EvrovanProzentAusgabeAktivieren = False
         Me.SignaturBezeichnung.EvrovanProzentText = "0,00000"

@@ -192,7 +192,7 @@ Public Class frmKurzBriefSignatur
     Private Sub cmdNeu_Click(sender As Object, e As EventArgs) Handles cmdNeu.Click
 
         If gespeichert = False Then
-            If EvrovanMsgBox.Show("Sie haben die aktuelle Vorlage nicht gespeichert. Wollen Sie dies jetzt tun?", EvrovanMsgBoxStyle.SmallYesNo) = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Sie haben die aktuelle Vorlage nicht gespeichert. Wollen Sie dies jetzt tun?", EvrovanMsgBoxStyle.ButtonYesNo) = EvrovanMsgBoxResult.EvrovanYes Then
                 speichern()
             Else
                 ' Drops the unsaved row before AddNew creates another.
@@ -207,7 +207,7 @@ Public Class frmKurzBriefSignatur
     Private Sub AddSignatur()
 
         If gespeichert = False Then
-            If EvrovanMsgBox.Show("Sie haben die aktuelle Vorlage nicht gespeichert. Wollen Sie dies jetzt tun?", EvrovanMsgBoxStyle.SmallYesNo) = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Sie haben die aktuelle Vorlage nicht gespeichert. Wollen Sie dies jetzt tun?", EvrovanMsgBoxStyle.ButtonYesNo) = EvrovanMsgBoxResult.EvrovanYes Then
                 speichern()
             Else
                 BS_Signatur.RemoveCurrent()
@@ -261,7 +261,7 @@ Public Class frmKurzBriefSignatur
     Private Sub Löschen()
         Try
 
-            If EvrovanMsgBox.Show("Aktuelle Signatur löschen", 21114, "Löschen", "Nicht löschen", "KurzBriefSignatur", "Signatur löschen") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Aktuelle Signatur löschen", 21114, "Löschen", "Nicht löschen", "KurzBriefSignatur", "Signatur löschen") = EvrovanMsgBoxResult.EvrovanYes Then
 
                 Dim idNummer As Long = EvrovanDGVSignatur.Rows(rowIndex).Cells("ID").Value
 

@@ -3,14 +3,14 @@ Public Class frmRTF
     Function AppendString(ByVal strW As String, ByVal strAppend As String) As String
         ' Only input starting with "{\rtf" counts as RTF. If neither part is RTF, the strings are
         ' simply joined.
-        If Strings.Left(strW, 5) = "{\rtf" Or Strings.Left(strAppend, 5) = "{\rtf" Then
-            If Strings.Left(strW, 5) = "{\rtf" Then
+        If Microsoft.VisualBasic.Left(strW, 5) = "{\rtf" Or Microsoft.VisualBasic.Left(strAppend, 5) = "{\rtf" Then
+            If Microsoft.VisualBasic.Left(strW, 5) = "{\rtf" Then
                 RTF.Rtf = strW
             Else
                 RTF.Text = strW
             End If
 
-            If Strings.Left(strAppend, 5) = "{\rtf" Then
+            If Microsoft.VisualBasic.Left(strAppend, 5) = "{\rtf" Then
                 RTF2.Rtf = strAppend
                 RTF.SelectionStart = Len(RTF.Text)
                 RTF.SelectionLength = Len(RTF2.Text)

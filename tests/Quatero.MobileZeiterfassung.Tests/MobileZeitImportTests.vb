@@ -9,6 +9,8 @@ Public Class MobileZeitImportTests
     Implements IClassFixture(Of ServerFixture)
 
     Public Sub New(server As ServerFixture)
+        ' The user who books comes from the Access host in the program; here from the test mode.
+        Quatero.Basis.App.IsTest = True
     End Sub
 
     <Fact>
