@@ -175,6 +175,15 @@ Public Class Adresse
         Return Gefunden
     End Function
 
+    ''' <summary>True when an address with this number stands in the group.</summary>
+    Public Shared Function Exists(Nummer As Integer, Gruppe As AdrGruppe) As Boolean
+        Dim cmd As SqlCommand = AdrConnect.SqlConnector.CreateSqlCommand
+        cmd.CommandText = "SELECT COUNT(*) FROM Adressen WHERE Nummer=@Nummer AND Gruppe=@Gruppe"
+        cmd.Parameters.AddWithValue("@Nummer", Nummer)
+        cmd.Parameters.AddWithValue("@Gruppe", CInt(Gruppe))
+        Return UtilInt.NZ(cmd.ExecuteScalar()) > 0
+    End Function
+
     ''' <summary>
     ''' Asks for a new customer card number and returns it; the old one when the entry is empty or
     ''' the number already belongs to another address of the group.

@@ -11,7 +11,7 @@ Imports Quatero.Basis.App
 Imports Quatero.Basis.Forms
 Imports Quatero.Basis.Vorgaben
 Imports Quatero.Basis.Registry
-Imports SqlConnector = MZeitConnect.SqlConnector
+Imports SqlConnector = Quatero.Basis.Datenbank.SqlConnect
 
 
 Partial Public Class frmMain
@@ -304,11 +304,11 @@ Partial Public Class frmMain
                             ' The same map.html in the application folder is overwritten on
                             ' every click. Process.Start then opens it with the handler
                             ' registered for .html.
-                            Dim stream As New StreamWriter(ProgPfad.AnwendungsPfad & "\map.html", False, Encoding.UTF8)
+                            Dim stream As New StreamWriter(App.ProgPfad.AnwendungsPfad & "\map.html", False, Encoding.UTF8)
                             stream.Write(htmlContent)
                             stream.Close()
 
-                            System.Diagnostics.Process.Start(ProgPfad.AnwendungsPfad & "\map.html")
+                            System.Diagnostics.Process.Start(App.ProgPfad.AnwendungsPfad & "\map.html")
                         Catch ex As Exception
                             MsgBox(ex.Message)
                         End Try

@@ -124,7 +124,7 @@ Partial Class VorgabeEchtzeit
         Me.EZProgPfad.VorgabeInfoText = Nothing
         Me.EZProgPfad.VorgabeKey = "MZeitEZProgPfad"
         Me.EZProgPfad.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.EZProgPfad.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.string
+        Me.EZProgPfad.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'cmdEZReportsDO
         '
@@ -162,7 +162,7 @@ Partial Class VorgabeEchtzeit
         Me.EZPfad.VorgabeInfoText = Nothing
         Me.EZPfad.VorgabeKey = "MZeitEZReportsPfad"
         Me.EZPfad.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.EZPfad.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.string
+        Me.EZPfad.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'ConfigPathButton
         '
@@ -200,7 +200,7 @@ Partial Class VorgabeEchtzeit
         Me.EchtzeitConfigPfad.VorgabeInfoText = Nothing
         Me.EchtzeitConfigPfad.VorgabeKey = "MZeiterfassungEchzeitConfigPfad"
         Me.EchtzeitConfigPfad.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.EchtzeitConfigPfad.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.string
+        Me.EchtzeitConfigPfad.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'sgbEchtzeitConfig
         '
@@ -229,7 +229,7 @@ Partial Class VorgabeEchtzeit
         Me.txtEchtzeitConfig.EvrovanDataBoundProzentBox = False
         Me.txtEchtzeitConfig.EvrovanFormatEnabled = False
         Me.txtEchtzeitConfig.EvrovanFormatString = "#,##0.00"
-        Me.txtEchtzeitConfig.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.decimalValue
+        Me.txtEchtzeitConfig.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtEchtzeitConfig.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtEchtzeitConfig.EvrovanOnFocusTextSelected = False
         Me.txtEchtzeitConfig.EvrovanProzentAusgabeAktivieren = False
@@ -242,7 +242,7 @@ Partial Class VorgabeEchtzeit
         Me.cmdSaveSettings.Location = New System.Drawing.Point(364, 476)
         Me.cmdSaveSettings.Name = "cmdSaveSettings"
         Me.cmdSaveSettings.Size = New System.Drawing.Size(75, 23)
-        Me.cmdSaveSettings.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normalButton
+        Me.cmdSaveSettings.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmdSaveSettings.EvrovanClickOnEnter = False
         Me.cmdSaveSettings.EvrovanImageKey = Nothing
         Me.cmdSaveSettings.TabIndex = 2
@@ -282,7 +282,7 @@ Partial Class VorgabeEchtzeit
         Me.VorgabeCheckBox3.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox3.VorgabeKey = "VorgNrEntTerminNr"
         Me.VorgabeCheckBox3.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.bool
+        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanLabel6
         '
@@ -306,7 +306,7 @@ Partial Class VorgabeEchtzeit
         Me.vcbDigizeitImportAnz.VorgabeInfoText = Nothing
         Me.vcbDigizeitImportAnz.VorgabeKey = "DigizeitImportAktiv"
         Me.vcbDigizeitImportAnz.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.vcbDigizeitImportAnz.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.bool
+        Me.vcbDigizeitImportAnz.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'slblDigizeitExport
         '
@@ -342,7 +342,7 @@ Partial Class VorgabeEchtzeit
         Me.VorgabeCheckBox2.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox2.VorgabeKey = "DigizeitExportAktiv"
         Me.VorgabeCheckBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.bool
+        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'lbEchtzeit
         '
@@ -366,7 +366,7 @@ Partial Class VorgabeEchtzeit
         Me.VorgabeCheckBox1.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox1.VorgabeKey = "EZExImportAktiv"
         Me.VorgabeCheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.bool
+        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanGroupBox1
         '
@@ -502,7 +502,7 @@ Partial Class VorgabeEchtzeit
         Me.dgvMZKst.EvrovanDGVColsNotInvisible = Nothing
         Me.dgvMZKst.EvrovanDGVEditColumns = Nothing
         Me.dgvMZKst.EvrovanDGVRegistryKey = "EvrovanForm_dgvKstMZ"
-        Me.dgvMZKst.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.kompletteFormatierung
+        Me.dgvMZKst.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.dgvMZKst.EvrovanDGVStyle = True
         Me.dgvMZKst.EvrovanEnableSystemContextMenu = False
         Me.dgvMZKst.TabIndex = 1
@@ -526,7 +526,7 @@ Partial Class VorgabeEchtzeit
         Me.dgvKst.EvrovanDGVColsNotInvisible = Nothing
         Me.dgvKst.EvrovanDGVEditColumns = Nothing
         Me.dgvKst.EvrovanDGVRegistryKey = "EvrovanForm_dgvKst"
-        Me.dgvKst.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.kompletteFormatierung
+        Me.dgvKst.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.dgvKst.EvrovanDGVStyle = True
         Me.dgvKst.TabIndex = 0
         '

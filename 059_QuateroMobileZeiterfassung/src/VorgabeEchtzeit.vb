@@ -3,7 +3,7 @@ Imports Quatero.Basis.Vorgaben
 
 Imports System.Data.SqlClient
 
-Imports MZeitConnect.SqlConnector
+Imports Quatero.Basis.Datenbank.SqlConnect
 Imports Quatero.Basis
 Imports Quatero.Basis.Datenbank
 
@@ -66,7 +66,7 @@ Public Class VorgabeEchtzeit
         stream.Write(txtEchtzeitConfig.Text)
         stream.Close()
         stream = Nothing
-        ProgLog.Anlegen(ProgLog.EvrovanModul.Zeiterfassung, "Echtzeit config wurde verändert!", ProgLog.Wichtigkeit.Normal)
+        ProgLog.Anlegen(ProgLog.EvrovanModul.MobZeitErf, "Echtzeit config wurde verändert!", ProgLog.Wichtigkeit.unkritisch)
     End Sub
 
     Private Sub cmdSaveSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveSettings.Click
@@ -162,7 +162,7 @@ Public Class VorgabeEchtzeit
         Dim K As String
         K = CStr(dgvMZKst.SelectedRows(0).Cells("KostenStelle").Value)
         ' Single quotes are doubled because the criteria string is built as an SQL literal.
-        Dim KNr As Integer = DLookUp("Rang", "MZeitKostenstellen", "KostenStelle = '" & Replace(K, "'", "''") & "'")
+        Dim KNr As Integer = SqlConnect.DLookUp("Rang", "MZeitKostenstellen", "KostenStelle = '" & Replace(K, "'", "''") & "'")
 
         If KNr > 0 Then
             Dim dtVorKst As New DataTable
@@ -172,7 +172,7 @@ Public Class VorgabeEchtzeit
             dtVorKst = GetData(cmdSelectVor)
 
             'Holen der Kst Nr welche getaucht wird
-            VertauschKst = DLookUp("KostenStelle", "MZeitKostenstellen", "Rang = " & KNr - 1)
+            VertauschKst = SqlConnect.DLookUp("KostenStelle", "MZeitKostenstellen", "Rang = " & KNr - 1)
             'NEwe Reihenfolge festlegen
             Dim cmdUpdateDir As New SqlClient.SqlCommand
             cmdUpdateDir.Connection = GetSqlCon
@@ -206,7 +206,7 @@ Public Class VorgabeEchtzeit
 
         Dim K As String
         K = CStr(dgvMZKst.SelectedRows(0).Cells("KostenStelle").Value)
-        Dim KNr As Integer = DLookUp("Rang", "MZeitKostenstellen", "KostenStelle = '" & Replace(K, "'", "''") & "'")
+        Dim KNr As Integer = SqlConnect.DLookUp("Rang", "MZeitKostenstellen", "KostenStelle = '" & Replace(K, "'", "''") & "'")
         Dim maxKstNr As Integer = DMax("Rang", "MZeitKostenstellen", "")
 
         If KNr < maxKstNr Then
@@ -217,7 +217,7 @@ Public Class VorgabeEchtzeit
             dtVorKst = GetData(cmdSelectVor)
 
             'Holen der Kst Nr welche getaucht wird
-            VertauschKst = DLookUp("KostenStelle", "MZeitKostenstellen", "Rang = " & KNr + 1)
+            VertauschKst = SqlConnect.DLookUp("KostenStelle", "MZeitKostenstellen", "Rang = " & KNr + 1)
             'Neue Reihenfolge festlegen
             Dim cmdUpdateDir As New SqlClient.SqlCommand
             cmdUpdateDir.Connection = GetSqlCon

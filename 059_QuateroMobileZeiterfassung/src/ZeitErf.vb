@@ -1,4 +1,4 @@
-Imports MZeitConnect.SqlConnector
+Imports Quatero.Basis.Datenbank.SqlConnect
 Imports Quatero.Basis
 Imports Quatero.Basis.Datenbank
 Imports Quatero.Basis.Datentypen
@@ -48,7 +48,7 @@ Public Class ZeitErf
     Private Function LohnkostenErmitteln() As Double
         ' Both keys are Integers, so the filter holds only digits, e.g. "Gruppe = 5 AND Nummer =
         ' 12".
-        Dim db As Double = CDbl(DLookUp("LohnkostenProStunde", "Adressen", ("Gruppe = " & AdrGruppe & " AND Nummer = " & AdrNummer)))
+        Dim db As Double = CDbl(SqlConnect.DLookUp("LohnkostenProStunde", "Adressen", ("Gruppe = " & AdrGruppe & " AND Nummer = " & AdrNummer)))
         Return db
     End Function
 

@@ -2,7 +2,7 @@ Imports Quatero.Zeiterfassung
 Imports Quatero.Zeiterfassung.BLL
 Imports Quatero.Zeiterfassung.BLL.ZFFeiertage
 Imports Quatero.Zeiterfassung.Anwesenheit
-Imports Quatero.Basis.Datenbank.MZeitConnect
+Imports Quatero.MobileZeiterfassung.MZeitConnect
 Imports Quatero.Basis.Datentypen
 ''' <summary>
 ''' Splits one booked period of an employee into segments along the weekly model stored for that

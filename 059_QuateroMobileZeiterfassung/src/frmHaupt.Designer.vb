@@ -75,7 +75,7 @@ Partial Class frmHaupt
         Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = Nothing
-        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.NoSave
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.EvrovanSplitContainer1.TabIndex = 0
         '
         'EvrovanSplitContainer2
@@ -97,7 +97,7 @@ Partial Class frmHaupt
         Me.EvrovanSplitContainer2.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer2.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer2.EvrovanSCSplitterRegistryKey = Nothing
-        Me.EvrovanSplitContainer2.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.NoSave
+        Me.EvrovanSplitContainer2.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.EvrovanSplitContainer2.TabIndex = 0
         '
         'GridGruppe
@@ -119,7 +119,7 @@ Partial Class frmHaupt
         Me.GridGruppe.EvrovanDGVColsNotInvisible = Nothing
         Me.GridGruppe.EvrovanDGVEditColumns = Nothing
         Me.GridGruppe.EvrovanDGVRegistryKey = "EvrovanForm_EvrovanDataGridView1"
-        Me.GridGruppe.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NoSave
+        Me.GridGruppe.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.GridGruppe.EvrovanDGVStyle = True
         Me.GridGruppe.TabIndex = 0
         '
@@ -163,7 +163,7 @@ Partial Class frmHaupt
         Me.GridMonteur.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn6)
         Me.GridMonteur.EvrovanDGVEditColumns = Nothing
         Me.GridMonteur.EvrovanDGVRegistryKey = "EvrovanForm_GridMonteur"
-        Me.GridMonteur.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NoSave
+        Me.GridMonteur.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.GridMonteur.EvrovanDGVStyle = True
         Me.GridMonteur.TabIndex = 0
         '
@@ -186,7 +186,7 @@ Partial Class frmHaupt
         Me.GridProjekt.EvrovanDGVColsNotInvisible = Nothing
         Me.GridProjekt.EvrovanDGVEditColumns = Nothing
         Me.GridProjekt.EvrovanDGVRegistryKey = "EvrovanForm_GridProjekt"
-        Me.GridProjekt.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NoSave
+        Me.GridProjekt.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.GridProjekt.EvrovanDGVStyle = True
         Me.GridProjekt.TabIndex = 0
         '

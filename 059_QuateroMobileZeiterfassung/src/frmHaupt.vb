@@ -1,5 +1,5 @@
 Imports Quatero.Basis.Datenbank
-Imports MZeitConnect.SqlConnector
+Imports Quatero.Basis.Datenbank.SqlConnect
 Imports Quatero.Basis
 Imports Quatero.Projektauftrag
 Imports Quatero.Basis.Datentypen

@@ -231,7 +231,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmdvorgabe_Click(sender As Object, e As EventArgs) Handles cmdvorgabe.Click
-        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.NtfkZeiterfMobile, "Mobile Zeiterfassung", True, Nothing, VorgabeBaumConfigFile.Standard)
+        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Zeiterfassung, "Mobile Zeiterfassung", True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
     End Sub
 
     Private Sub GetBenProjektNr()
@@ -408,10 +408,10 @@ Partial Public Class frmMain
         For Each Row In GridProjekte.Rows
             If Row.Cells("Nummer").Value.ToString() = VorgangsNr Then
                 If Projekt = True Then
-                    EvrovanMsgBox.Show("Das Projekt " & VorgangsNr & " ist in der Auflistung schon vorhanden.", EvrovanMsgBoxStyle.OkOnly)
+                    EvrovanMsgBox.Show("Das Projekt " & VorgangsNr & " ist in der Auflistung schon vorhanden.", EvrovanMsgBoxStyle.ButtonOKOnly)
                     Return False
                 Else
-                    EvrovanMsgBox.Show("Der Auftrag " & VorgangsNr & " ist in der Auflistung schon vorhanden.", EvrovanMsgBoxStyle.OkOnly)
+                    EvrovanMsgBox.Show("Der Auftrag " & VorgangsNr & " ist in der Auflistung schon vorhanden.", EvrovanMsgBoxStyle.ButtonOKOnly)
                     Return False
                 End If
 

@@ -12,8 +12,6 @@ Imports Quatero.Zeiterfassung
 Partial Public Class frmMain
     Inherits EvrovanForm
 
-    Private Property SqlReMonteur As SqlConnectResult
-    Private Property SqlReGruppe As SqlConnectResult
     ''' <summary>
     ''' This builds the wage-type export, one "Bezeichnung;KostenStelle" line per row.
     ''' </summary>
@@ -142,7 +140,6 @@ Partial Public Class frmMain
         SplitContainerMonteur.Panel2Collapsed = False
         GridGridMonteurDDLaden()
     End Sub
-    Private Property m_mousedown As Boolean
     ''' <summary>
     ''' Only a single left click arms a drag. A double click disarms it, so double-clicking a row
     ''' never starts one.
@@ -188,7 +185,7 @@ Partial Public Class frmMain
             sqlcomm.ExecuteScalar()
             loadGridMonteur(CInt(GridGruppe.SelectedRows(0).Cells("Nr").Value))
         Else
-            EvrovanMsgBox.Show("Der Gruppe 0 kann kein Monteur hinzugefügt werden.", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Der Gruppe 0 kann kein Monteur hinzugefügt werden.", EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
     End Sub
 
@@ -303,7 +300,7 @@ Partial Public Class frmMain
                 ' This runs whenever EZPfad exists, even if its Export subfolder does not.
                 EZExec()
             Else
-                EvrovanMsgBox.Show("Der angegebene Reports Pfad existiert nicht.", EvrovanMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("Der angegebene Reports Pfad existiert nicht.", EvrovanMsgBoxStyle.ButtonOKOnly)
             End If
         End If
         If (Digiaktiv = True) Then

@@ -173,7 +173,7 @@ Partial Public Class frmMain
     Me.cmdvorgabe.Location = New System.Drawing.Point(733, 627)
     Me.cmdvorgabe.Name = "cmdvorgabe"
     Me.cmdvorgabe.Size = New System.Drawing.Size(26, 24)
-    Me.cmdvorgabe.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+    Me.cmdvorgabe.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
     Me.cmdvorgabe.EvrovanClickOnEnter = False
     Me.cmdvorgabe.EvrovanImageKey = "Einstellungen"
     Me.cmdvorgabe.TabIndex = 4
@@ -199,7 +199,7 @@ Partial Public Class frmMain
     Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
     Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
     Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = Nothing
-    Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.no
+    Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
     Me.EvrovanSplitContainer1.TabIndex = 11
     '
     'EvrovanGroupBox7
@@ -324,7 +324,7 @@ Partial Public Class frmMain
     Me.GridGruppe.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn14)
     Me.GridGruppe.EvrovanDGVEditColumns = Nothing
     Me.GridGruppe.EvrovanDGVRegistryKey = "MZeitGruppe"
-    Me.GridGruppe.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.no
+    Me.GridGruppe.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
     Me.GridGruppe.EvrovanDGVStyle = True
     Me.GridGruppe.TabIndex = 4
     '
@@ -346,7 +346,7 @@ Partial Public Class frmMain
     Me.EvrovanSplitContainer2.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
     Me.EvrovanSplitContainer2.EvrovanSCPanel2MinSize = 25
     Me.EvrovanSplitContainer2.EvrovanSCSplitterRegistryKey = Nothing
-    Me.EvrovanSplitContainer2.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.no
+    Me.EvrovanSplitContainer2.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
     Me.EvrovanSplitContainer2.TabIndex = 0
     '
     'SplitContainerMonteur
@@ -369,7 +369,7 @@ Partial Public Class frmMain
     Me.SplitContainerMonteur.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
     Me.SplitContainerMonteur.EvrovanSCPanel2MinSize = 25
     Me.SplitContainerMonteur.EvrovanSCSplitterRegistryKey = Nothing
-    Me.SplitContainerMonteur.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.no
+    Me.SplitContainerMonteur.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
     Me.SplitContainerMonteur.TabIndex = 3
     '
     'EvrovanGroupBox6
@@ -505,7 +505,7 @@ Partial Public Class frmMain
     Me.GridMonteur.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn19)
     Me.GridMonteur.EvrovanDGVEditColumns = Nothing
     Me.GridMonteur.EvrovanDGVRegistryKey = "MZeitMonteur"
-    Me.GridMonteur.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.no
+    Me.GridMonteur.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
     Me.GridMonteur.EvrovanDGVStyle = True
     Me.GridMonteur.TabIndex = 5
     '
@@ -583,7 +583,7 @@ Partial Public Class frmMain
     Me.GridMonteurDD.EvrovanDGVColsNotInvisible = Nothing
     Me.GridMonteurDD.EvrovanDGVEditColumns = Nothing
     Me.GridMonteurDD.EvrovanDGVRegistryKey = "EvrovanForm_GridMonteurDD"
-    Me.GridMonteurDD.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.no
+    Me.GridMonteurDD.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
     Me.GridMonteurDD.EvrovanDGVStyle = True
     Me.GridMonteurDD.TabIndex = 0
     '
@@ -701,7 +701,7 @@ Partial Public Class frmMain
     Me.GridProjekte.EvrovanDGVColsNotInvisible = Nothing
     Me.GridProjekte.EvrovanDGVEditColumns = Nothing
     Me.GridProjekte.EvrovanDGVRegistryKey = ""
-    Me.GridProjekte.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.none
+    Me.GridProjekte.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
     Me.GridProjekte.EvrovanDGVStyle = True
     Me.GridProjekte.TabIndex = 0
     '
@@ -712,7 +712,7 @@ Partial Public Class frmMain
     Me.cmdSendenEmpfangen.Location = New System.Drawing.Point(846, 627)
     Me.cmdSendenEmpfangen.Name = "cmdSendenEmpfangen"
     Me.cmdSendenEmpfangen.Size = New System.Drawing.Size(113, 24)
-    Me.cmdSendenEmpfangen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normal
+    Me.cmdSendenEmpfangen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
     Me.cmdSendenEmpfangen.EvrovanClickOnEnter = False
     Me.cmdSendenEmpfangen.EvrovanImageKey = Nothing
     Me.cmdSendenEmpfangen.TabIndex = 12
@@ -918,7 +918,7 @@ Partial Public Class frmMain
     Me.GridHistory.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn32)
     Me.GridHistory.EvrovanDGVEditColumns = Nothing
     Me.GridHistory.EvrovanDGVRegistryKey = "EvrovanForm_GridHistory"
-    Me.GridHistory.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.no
+    Me.GridHistory.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
     Me.GridHistory.EvrovanDGVStyle = True
     Me.GridHistory.TabIndex = 0
     '
@@ -1042,7 +1042,7 @@ Partial Public Class frmMain
     Me.cmdHistoryFilter.Location = New System.Drawing.Point(728, 16)
     Me.cmdHistoryFilter.Name = "cmdHistoryFilter"
     Me.cmdHistoryFilter.Size = New System.Drawing.Size(105, 32)
-    Me.cmdHistoryFilter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.large
+    Me.cmdHistoryFilter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
     Me.cmdHistoryFilter.EvrovanClickOnEnter = False
     Me.cmdHistoryFilter.EvrovanImageKey = "Vorschau"
     Me.cmdHistoryFilter.TabIndex = 10
@@ -1064,7 +1064,7 @@ Partial Public Class frmMain
     Me.HistoryRefresh.Location = New System.Drawing.Point(839, 16)
     Me.HistoryRefresh.Name = "HistoryRefresh"
     Me.HistoryRefresh.Size = New System.Drawing.Size(105, 32)
-    Me.HistoryRefresh.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.large
+    Me.HistoryRefresh.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
     Me.HistoryRefresh.EvrovanClickOnEnter = False
     Me.HistoryRefresh.EvrovanImageKey = ""
     Me.HistoryRefresh.TabIndex = 1
@@ -1148,7 +1148,7 @@ Partial Public Class frmMain
     Me.Name = "frmMain"
     Me.EvrovanFormBackupLeft = 15
     Me.EvrovanFormBackupTop = 2
-    Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.none
+    Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
     Me.Text = "Mobile Zeiterfassung - 25.05.2012"
     Me.EvrovanSplitContainer1.Panel1.ResumeLayout(False)
     Me.EvrovanSplitContainer1.Panel2.ResumeLayout(False)

@@ -11,12 +11,15 @@ Namespace Global.Belletra.Basis.Variables
         Private Sub New()
         End Sub
 
-        ''' <summary>The licence as the program holds it.</summary>
-        Public Shared ReadOnly Property LiBraSRegistierung As Registrierung
+        ''' <summary>The licence as the program holds it; set to Nothing, it is read anew on next use.</summary>
+        Public Shared Property LiBraSRegistierung As Registrierung
             Get
                 If s_Registrierung Is Nothing Then s_Registrierung = New Registrierung
                 Return s_Registrierung
             End Get
+            Set(value As Registrierung)
+                s_Registrierung = value
+            End Set
         End Property
 
         ''' <summary>The data folder of the program (ProgPfad.DatenPfad).</summary>
