@@ -117,7 +117,7 @@ Public Class InteropStart
     Public Function ArtikelSuchenID(artSuchbegriff As String) As Long
         ' Only this search passes the term through UtilString.NZ with an empty default.
         ' ArtikelSuchenNummer hands its term on unchanged.
-        Return ArtikelBase.SuchenIdent(UtilString.NZ(artSuchbegriff, ""), EingrenzungSuche.None, False, False, True, False)
+        Return ArtikelBase.SuchenIdent(UtilString.NZ(artSuchbegriff, ""), EingrenzungSuche.Keine, False, False, True, False)
     End Function
 
     Public Function ArtikelSuchenNummer(Suchbegriff As String) As Long
@@ -234,10 +234,10 @@ Public Class InteropStart
                 If Not App.AccessApplication Is Nothing Then
                     Dim objprocstartinfo As New ProcessStartInfo
                     Dim ProgTestPfad As String = App.ProgPfad.ProgrammMdePfad
-                    objprocstartinfo.FileName = ProgTestPfad.BackslashAnhängen & "DLLs\Belletra.Artikel.VerlagszusammenschlüsseBearbeiten.exe"
+                    objprocstartinfo.FileName = UtilString.BackslashAnhängen(ProgTestPfad) & "DLLs\Belletra.Artikel.VerlagszusammenschlüsseBearbeiten.exe"
 
                     If Not File.Exists(objprocstartinfo.FileName) Then
-                        objprocstartinfo.FileName = App.ProgPfad.AnwendungsPfad.BackslashAnhängen & "DLLs\Belletra.Artikel.VerlagszusammenschlüsseBearbeiten.exe"
+                        objprocstartinfo.FileName = UtilString.BackslashAnhängen(App.ProgPfad.AnwendungsPfad) & "DLLs\Belletra.Artikel.VerlagszusammenschlüsseBearbeiten.exe"
                         If Not File.Exists(objprocstartinfo.FileName) Then
                             objprocstartinfo.FileName = "C:\belletra.net\DLLs-Finisch\Belletra.Artikel.VerlagszusammenschlüsseBearbeiten.exe"
                         End If
@@ -739,10 +739,10 @@ Public Class InteropStart
     Private Function getArtikelToolsProcInfo() As ProcessStartInfo
         Dim objprocstartinfo As New ProcessStartInfo
         Dim ProgTestPfad As String = App.ProgPfad.ProgrammMdePfad
-        objprocstartinfo.FileName = ProgTestPfad.BackslashAnhängen & "DLLs\Belletra.Artikel.Tools.exe"
+        objprocstartinfo.FileName = UtilString.BackslashAnhängen(ProgTestPfad) & "DLLs\Belletra.Artikel.Tools.exe"
 
         If Not File.Exists(objprocstartinfo.FileName) Then
-            objprocstartinfo.FileName = App.ProgPfad.AnwendungsPfad.BackslashAnhängen & "DLLs\Belletra.Artikel.Tools.exe"
+            objprocstartinfo.FileName = UtilString.BackslashAnhängen(App.ProgPfad.AnwendungsPfad) & "DLLs\Belletra.Artikel.Tools.exe"
             If Not File.Exists(objprocstartinfo.FileName) Then
                 objprocstartinfo.FileName = "C:\belletra.net\DLLs-Finisch\Belletra.Artikel.Tools.exe"
             End If

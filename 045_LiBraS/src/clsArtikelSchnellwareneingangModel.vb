@@ -15,7 +15,6 @@ Imports System.Security.Cryptography
 
 Imports Quatero.Basis
 Imports Quatero.Basis.Datenbank
-Imports Quatero.Basis
 Imports Quatero.Basis.WPF
 
 Imports Belletra.Adressen
@@ -104,7 +103,7 @@ Public Class clsArtikelSchnellwareneingangModel
                                                            Pos.Remittierbar, _
                                                            Pos.Meldenummer, _
                                                            Pos.Lieferscheinnummer, _
-                                                           Pos.LieferscheinPosition, _
+                                                           Pos.LieferscheinPosNr, _
                                                            0, _
                                                            0, _
                                                            False, _

@@ -13,6 +13,9 @@ Imports Quatero.Basis.WPF
 Public Class clsSWEImportierenModel
     Inherits clsExcelImport
 
+    Private strDateiname As String
+    Private objParentDefinitionenForm As frmSWEImportDefinitionen
+
 
     Public Property Dateiname() As String
         Get

@@ -3,7 +3,6 @@ Option Infer Off
 
 Imports System.ComponentModel
 Imports Quatero.Basis
-Imports Quatero.Basis
 Imports LiBraS.Artikel.Datenzugriff
 
 ''' <summary>

@@ -224,7 +224,7 @@ Public Class clsUiBratavanWebBestQuelle_ELS
                 End If
             End If
             If InStr(e, "Bearb", CompareMethod.Text) > 0 Then
-                ShowAdresse(objVg.Kunde.AdrNummerZugeordnet, 1, AdrBaum.AdressDetail.Keine)
+                ShowAdresse(objVg.Kunde.AdrNummerZugeordnet, 1, AdrBaum.AdressDetail.NichtDefiniert)
             End If
         End If
     End Sub

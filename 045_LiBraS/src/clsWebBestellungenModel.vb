@@ -155,6 +155,19 @@ Partial Public Class clsWebBestellungenModel
         End Get
     End Property
 
+    ''' <summary>
+    ''' The customer picked in the address search is assigned to the order's customer, then
+    ''' reloaded as the reload command does.
+    ''' </summary>
+    Private Sub Exec_KundeSuchen(o As Object)
+        Dim objKunde As clsWebBestAdresse = TryCast(o, clsWebBestAdresse)
+        If objKunde Is Nothing Then Return
+        Dim Gefunden = BelleTra.Adressen.Allgemein.Adresse.Suchen(AdrGruppe.Kunde)
+        If Gefunden Is Nothing Then Return
+        objKunde.EingabeAdrNummerZugeordnet = Gefunden.Nummer
+        Exec_KundeReload(objKunde)
+    End Sub
+
     Private objCmdKundeReload As UiDelegateCommand
     Public ReadOnly Property CmdKundeReload As UiDelegateCommand
         Get
@@ -173,16 +186,16 @@ Partial Public Class clsWebBestellungenModel
         Dim objKunde As clsWebBestAdresse = TryCast(o, clsWebBestAdresse)
         If objKunde IsNot Nothing Then
             If objKunde.AdrNummerZugeordnet > 0 AndAlso
-               BelleTra.Adressen.Allgemein.Adresse.Exists(objKunde.AdrNummerZugeordnet, AdrGruppe.Kunden) Then
+               BelleTra.Adressen.Allgemein.Adresse.Exists(objKunde.AdrNummerZugeordnet, AdrGruppe.Kunde) Then
 
                 With objKunde
                     Using ada As New Artikel.Datenzugriff.tblAdressenTableAdapters.AdressenTableAdapter
                         ada.ClearBeforeFill = False
                         'Daten laden
-                        ada.FillByGruppeNummer(objKunde.ZugeordneteAdresse.Table, My.Enums.AdrGruppe.Kunden, objKunde.AdrNummerZugeordnet)
+                        ada.FillByGruppeNummer(objKunde.ZugeordneteAdresse.Table, AdrGruppe.Kunde, objKunde.AdrNummerZugeordnet)
                     End Using
                     'Adressdaten im Vorgang ändern und liste neu anzeigen 
-                    .SetZugeordneteAdresse(My.Enums.AdrGruppe.Kunden, objKunde.AdrNummerZugeordnet)
+                    .SetZugeordneteAdresse(AdrGruppe.Kunde, objKunde.AdrNummerZugeordnet)
                     .Parent.Verarbeiten = True
                     ' For Bratavan (QuelleID 1), the reloaded address is also applied to every other
                     ' new order whose customer has the same assigned number. The current order is
@@ -195,8 +208,8 @@ Partial Public Class clsWebBestellungenModel
                             ada.ClearBeforeFill = False
                             For Each obg In Bratavan_WebBestQuelle.NeueBestellvorgaenge
                                 If obg.Kunde.AdrNummerZugeordnet = .AdrNummerZugeordnet AndAlso Not obg.Equals(.Parent) Then
-                                    ada.FillByGruppeNummer(obg.Kunde.ZugeordneteAdresse.Table, My.Enums.AdrGruppe.Kunden, obg.Kunde.AdrNummerZugeordnet)
-                                    obg.Kunde.SetZugeordneteAdresse(My.Enums.AdrGruppe.Kunden, objKunde.AdrNummerZugeordnet)
+                                    ada.FillByGruppeNummer(obg.Kunde.ZugeordneteAdresse.Table, AdrGruppe.Kunde, obg.Kunde.AdrNummerZugeordnet)
+                                    obg.Kunde.SetZugeordneteAdresse(AdrGruppe.Kunde, objKunde.AdrNummerZugeordnet)
                                     obg.Verarbeiten = True
                                 End If
                             Next

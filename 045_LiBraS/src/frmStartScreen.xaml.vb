@@ -8,7 +8,6 @@ Imports System.Windows.Markup
 Imports LiBraS.Artikel.Datenzugriff
 Imports Quatero.Basis
 Imports Quatero.Basis.CommBase
-Imports Quatero.Basis
 Imports Quatero.Basis.Registry
 Imports Belletra.Basis.Variables
 

@@ -183,7 +183,7 @@ Public Class frmWebBestBearbeiten
 				If e.Key = Key.Space OrElse e.Key = Key.Enter Then
 
 					Dim objDataGrid As DataGrid = Quatero.Basis.WPF.VisualTools. _
-					FindVisualParent(Of DataGrid)(objCell)
+					FindAncestor(Of DataGrid)(objCell)
 					Dim objBestVorgang As Artikel.Datenzugriff.clsWebBestVorgang = _
 					 TryCast(objDataGrid.CurrentItem, Artikel.Datenzugriff.clsWebBestVorgang)
 					If objBestVorgang IsNot Nothing Then

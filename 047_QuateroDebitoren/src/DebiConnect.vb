@@ -122,7 +122,7 @@ Public Class DebiConnect
     Try
 
       ' Logged before any delete runs, so the entry exists even if the deletes fail.
-      ProgLog.Anlegen(ProgLog.EvrovanModul.FiBu, "Debitor Gs " & GsNr & " ausbuchen: " & RechNr & ", " & Betrag, ProgLog.Wichtigkeit.Normal)
+      ProgLog.Anlegen(ProgLog.EvrovanModul.Fibu_Export, "Debitor Gs " & GsNr & " ausbuchen: " & RechNr & ", " & Betrag, ProgLog.Wichtigkeit.unkritisch)
 
       If Not IsStringLeer(RechNr) Then
         Cmd.CommandText = "DELETE FROM DebiVerw_Buchungen WHERE KontoEvrovan=@FiBuKonto AND RechNr=@RechNr AND Betrag=@Betrag"
@@ -570,7 +570,7 @@ Public Class DebiConnect
   End Sub
 
   Public Shared Sub OpenEinstellungen()
-    ProgramOptionsAufruf.OpenProgramOptions(ModulNames.Debitoren.ToString, "Vorgaben", Nothing, Nothing, False, Nothing, ProgramOptionsNavBaum.ProgramOptionsVorgaben)
+    ProgramOptionsAufruf.OpenProgramOptions(VorgabeParentNode.Debitoren.ToString, "Vorgaben", Nothing, Nothing, False, Nothing, ProgramOptionsNavBaum.Evrovan)
   End Sub
 
   ''' <summary>
@@ -612,7 +612,7 @@ Public Class DebiConnect
   ''' DebiVerw.Create returns and restores it from minimized before showing the invoice.
   ''' </summary>
   Public Shared Sub ShowDebitor(RechNr As String)
-    If Not Berechtigt(ZurgriffsRechtTyp.Debitorenverwaltung, True) Then Return
+    If Not Berechtigt(ZurgriffsRechtTyp.Debitoren, True) Then Return
     Dim frmDebi As DebiVerw = DebiVerw.Create
     frmDebi.Visible = True
     If frmDebi.WindowState = FormWindowState.Minimized Then frmDebi.WindowState = FormWindowState.Normal

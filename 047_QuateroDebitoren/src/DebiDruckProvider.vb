@@ -156,7 +156,7 @@ Public Class DebiDruckProvider
 
 		' Vorschau selects screen output; otherwise the report goes to the printer.
 		Dim LLDruck As New clsDruckAllgemein(CInt( _
-		 IIf(Vorschau, evrovanDruckAusgabeModus.AnzeigeAufBildschirm, evrovanDruckAusgabeModus.AnzeigeAuf_Drucker)),
+		 IIf(Vorschau, evrovanDruckAusgabeModus.Vorschau, evrovanDruckAusgabeModus.Drucken)),
 		 Quatero.Basis.App.ProgPfad.DatenPfad, Quatero.Basis.App.ProgPfad.LokalerPfad)
 
 		LLDruck.AddDocument(New clsAllgemeinerLLDatenProvider(FormularTyp.Rechnungsausgangsliste, DruckVorlage, _
@@ -258,7 +258,7 @@ Public Class DebiDruckProvider
 		MainDs.Tables.Add(MainTable)
 
 		Dim LLDruck As New clsDruckAllgemein(CInt( _
-		 IIf(Vorschau, evrovanDruckAusgabeModus.AnzeigeAufBildschirm, evrovanDruckAusgabeModus.AnzeigeAuf_Drucker)),
+		 IIf(Vorschau, evrovanDruckAusgabeModus.Vorschau, evrovanDruckAusgabeModus.Drucken)),
 		 Quatero.Basis.App.ProgPfad.DatenPfad, Quatero.Basis.App.ProgPfad.LokalerPfad)
 
 		LLDruck.AddDocument(New clsAllgemeinerLLDatenProvider(FormularTyp.Detailbuchungsliste, DruckVorlage,
@@ -368,7 +368,7 @@ Public Class DebiDruckProvider
 		MainDs.Tables.Add(MainTable)
 
 		Dim LLDruck As New clsDruckAllgemein(CInt( _
-		 IIf(Vorschau, evrovanDruckAusgabeModus.AnzeigeAufBildschirm, evrovanDruckAusgabeModus.AnzeigeAuf_Drucker)),
+		 IIf(Vorschau, evrovanDruckAusgabeModus.Vorschau, evrovanDruckAusgabeModus.Drucken)),
 		 Quatero.Basis.App.ProgPfad.DatenPfad, Quatero.Basis.App.ProgPfad.LokalerPfad)
 
 		LLDruck.AddDocument(New clsAllgemeinerLLDatenProvider(FormularTyp.Manhvorschlagsliste, DruckVorlage,
@@ -461,7 +461,7 @@ Public Class DebiDruckProvider
 		MainDs.Tables.Add(MainTable)
 
 		Dim LLDruck As New clsDruckAllgemein(CInt( _
-		 IIf(Vorschau, evrovanDruckAusgabeModus.AnzeigeAufBildschirm, evrovanDruckAusgabeModus.AnzeigeAuf_Drucker)),
+		 IIf(Vorschau, evrovanDruckAusgabeModus.Vorschau, evrovanDruckAusgabeModus.Drucken)),
 		 Quatero.Basis.App.ProgPfad.DatenPfad, Quatero.Basis.App.ProgPfad.LokalerPfad)
 
 		LLDruck.AddDocument(New clsAllgemeinerLLDatenProvider(FormularTyp.Fälligkeitsliste, DruckVorlage,
@@ -564,7 +564,7 @@ Public Class DebiDruckProvider
 		MainDs.Tables.Add(MainTable)
 
 		Dim LLDruck As New clsDruckAllgemein(CInt( _
-		 IIf(Vorschau, evrovanDruckAusgabeModus.AnzeigeAufBildschirm, evrovanDruckAusgabeModus.AnzeigeAuf_Drucker)),
+		 IIf(Vorschau, evrovanDruckAusgabeModus.Vorschau, evrovanDruckAusgabeModus.Drucken)),
 		 Quatero.Basis.App.ProgPfad.DatenPfad, Quatero.Basis.App.ProgPfad.LokalerPfad)
 
 		LLDruck.AddDocument(New clsAllgemeinerLLDatenProvider(FormularTyp.Sicherheitenliste, DruckVorlage,
@@ -680,7 +680,7 @@ Public Class DebiDruckProvider
 		MainDs.Tables.Add(MainTable)
 
 		Dim LLDruck As New clsDruckAllgemein(CInt( _
-		 IIf(Vorschau, evrovanDruckAusgabeModus.AnzeigeAufBildschirm, evrovanDruckAusgabeModus.AnzeigeAuf_Drucker)),
+		 IIf(Vorschau, evrovanDruckAusgabeModus.Vorschau, evrovanDruckAusgabeModus.Drucken)),
 		 Quatero.Basis.App.ProgPfad.DatenPfad, Quatero.Basis.App.ProgPfad.LokalerPfad)
 
 		LLDruck.AddDocument(New clsAllgemeinerLLDatenProvider(FormularTyp.Statistik, DruckVorlage,
@@ -906,7 +906,7 @@ Public Class DebiDruckProvider
 
            ' Lastschriftsequenzen sortieren und Schleife über einzelnen Lastschriftsequenzen starten
            Dim druckJob As New clsDruckAllgemein(CInt( _
-	   IIf(Vorschau, evrovanDruckAusgabeModus.AnzeigeAufBildschirm, evrovanDruckAusgabeModus.AnzeigeAuf_Drucker)),
+	   IIf(Vorschau, evrovanDruckAusgabeModus.Vorschau, evrovanDruckAusgabeModus.Drucken)),
 	   Quatero.Basis.App.ProgPfad.DatenPfad, Quatero.Basis.App.ProgPfad.LokalerPfad)
            ' StartDruckschleife here and EndeDruckschleife after the loop put every sequence
            ' document into one print job.

@@ -135,7 +135,7 @@ Partial Class DebiSuche
         Me.btnSuchen.Location = New System.Drawing.Point(374, 9)
         Me.btnSuchen.Name = "btnSuchen"
         Me.btnSuchen.Size = New System.Drawing.Size(26, 24)
-        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSuchen.EvrovanClickOnEnter = False
         Me.btnSuchen.EvrovanImageKey = "Suchen"
         Me.btnSuchen.TabIndex = 26

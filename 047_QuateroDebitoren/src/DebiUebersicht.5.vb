@@ -197,11 +197,11 @@ Partial Public Class Debiuebersicht
             DB.KST = UtilString.NZ(Row.Cells("KST").Value)
 
             'Soll/Haben ermitteln: Bei Gutschriften Betrag immer negativ übergeben!
-            If DB.KontoEvrovan = DebitorEvrovanKonto.Bank Or _
+            If DB.KontoEvrovan = DebitorEvrovanKonto.Zahlungseingang Or _
                 DB.KontoEvrovan = DebitorEvrovanKonto.Skonto Or _
-                DB.KontoEvrovan = DebitorEvrovanKonto.Kasse Or _
-                DB.KontoEvrovan = DebitorEvrovanKonto.öffSkonto Or _
-                DB.KontoEvrovan = DebitorEvrovanKonto.Wechselskonto Or _
+                DB.KontoEvrovan = DebitorEvrovanKonto.Zahlungseingang Or _
+                DB.KontoEvrovan = DebitorEvrovanKonto.Skonto Or _
+                DB.KontoEvrovan = DebitorEvrovanKonto.Zahlungseingang Or _
                 DB.KontoEvrovan = DebitorEvrovanKonto.Zahlungseingang Then
                 If Row.Cells("S/H").Value = "S" Then
                     ' Payment-type accounts store the amount by its S/H side: "S" is saved
@@ -237,7 +237,7 @@ Partial Public Class Debiuebersicht
         Else
             strMsg = "Sie beabsichtigen einen Buchungssatz zu löschen!"
         End If
-        If EvrovanMsgBox.Show(strMsg, EvrovanMsgBoxStyle.YesNo Or EvrovanMsgBoxStyle.DefaultButton2, _
+        If EvrovanMsgBox.Show(strMsg, EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.DefaultButtonNo, _
                 "Löschen", "Nicht löschen", "DebiÜbersicht", "BuchLöschen") = MsgBoxResult.Yes Then
 
             For Each Row In grdBuchungen.SelectedRows
@@ -362,11 +362,11 @@ Partial Public Class Debiuebersicht
     Public Function CheckDatensatzLeave() As Boolean
         If m_Status = DebiuebersichtStatus.Anlegen Or m_Status = DebiuebersichtStatus.Bearbeiten Then
             Dim result As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Sie sind gerade beim anlegen/bearbeiten eines Debitors!", _
-                    EvrovanMsgBoxStyle.YesNoCancel, "Speichern", "Nicht speichern", "DebitorÜbersicht", "Datensatzwechsel")
+                    EvrovanMsgBoxStyle.ButtonYesNoCustum, "Speichern", "Nicht speichern", "DebitorÜbersicht", "Datensatzwechsel")
 
-            If result = EvrovanMsgBoxResult.Yes Then
+            If result = EvrovanMsgBoxResult.EvrovanYes Then
                 Return Speichern()
-            ElseIf result = EvrovanMsgBoxResult.Cancel Then
+            ElseIf result = EvrovanMsgBoxResult.EvrovanCancel Then
                 Return False
             End If
         End If
@@ -438,7 +438,7 @@ Partial Public Class Debiuebersicht
     End Function
 
     Protected Sub popUp_MenueOffeneRech_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        m_Filter = New DebiGetOPFilter(DebiRechArt.OP)
+        m_Filter = New DebiGetOPFilter(DebiRechArt.Offen)
         ShowData()
     End Sub
 
@@ -464,7 +464,7 @@ Partial Public Class Debiuebersicht
 
     Protected Sub popUp_Löschen_Click(ByVal sender As Object, ByVal e As EventArgs)
         If EvrovanMsgBox.Show("Debitor " & m_SelRechNr & " wirklich löschen?", _
-                EvrovanMsgBoxStyle.DefaultButton2 Or EvrovanMsgBoxStyle.YesNo, "Löschen", _
+                EvrovanMsgBoxStyle.DefaultButtonNo Or EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", _
                 "Nicht löschen", "Bestätigung") = MsgBoxResult.Yes Then
             ' The list is reloaded only after the user confirms the deletion.
             DebitorBase.Löschen(m_SelRechNr)
@@ -531,7 +531,7 @@ Partial Public Class Debiuebersicht
     ''' </summary>
     Protected Sub popUp_GutschriftZuRechnung_Ausbuchen_Click(ByVal sender As Object, ByVal e As EventArgs)
         If grdBuchungen.SelectedRows.Count > 0 Then
-            If EvrovanMsgBox.Show("Ausgewählte Gutschrift", EvrovanMsgBoxStyle.YesNo Or EvrovanMsgBoxStyle.DefaultButton2, _
+            If EvrovanMsgBox.Show("Ausgewählte Gutschrift", EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.DefaultButtonNo, _
                     "Ausbuchen", "Nicht ausbuchen", "DebiÜbersicht", "GutschriftAusbuchen") <> MsgBoxResult.Yes Then Return
 
             Dim GutschriftRechNr As String = grdBuchungen.SelectedRows(0).Cells("RechNr").Value

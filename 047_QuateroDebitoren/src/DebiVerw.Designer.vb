@@ -240,8 +240,8 @@ Partial Class DebiVerw
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.DebiVerw
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.UseForm
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Debitoren
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.Text = "Debitorenverwaltung"
         Me.Menue.ResumeLayout(False)
         Me.Menue.PerformLayout()

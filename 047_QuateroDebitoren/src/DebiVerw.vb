@@ -73,7 +73,7 @@ Public Class DebiVerw
         InitializeComponent()
 
         '-- Form-Versions-Titel ergänzen -- 2011.02.09 -- 03:25
-        Me.Text = Me.Text & " - Version vom " & App.Globals.VersionDatum
+        Me.Text = Me.Text & " - Version vom " & Basis.App.Globals.VersionDatum
 
     End Sub
 
@@ -88,7 +88,7 @@ Public Class DebiVerw
     End Sub
 
     Private Sub DebiVerw_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        App.CloseForms(Basis.FormsCore.EvrovanFormModul.FiBuModul)
+        Basis.App.CloseForms(Basis.FormsCore.EvrovanFormModul.Debitoren)
         If Me.panelFormHolder.SubForm IsNot Nothing Then
             ' Errors while closing the embedded view are ignored so the remaining cleanup still
             ' runs.
@@ -260,11 +260,11 @@ Public Class DebiVerw
                 Me.panelFormHolder.SubForm = New DebiVerwGutschriftenVerw
             Case Debitoren.DebiVerwAnsicht.FiBuExport
                 Me.btnFiBuExport.Checked = True
-                Me.panelFormHolder.SubForm = New FiBu.FiBuExportEingrenzung(FiBu.FiBuExportFilter.ModulOption.Debitoren, FiBu.FiBuExportFensterModus.FiBuExportModus)
+                Me.panelFormHolder.SubForm = New FiBu.FiBuExportEingrenzung(FiBu.FiBuExportFilter.ModulOption.Debitoren, FiBu.FiBuExportFensterModus.FiBuExport)
             Case Debitoren.DebiVerwAnsicht.GoBDFestschreiben
                 Me.btnGoBD.Checked = True
                 ' Same window class as the export, opened in locking mode instead of export mode.
-                Me.panelFormHolder.SubForm = New FiBu.FiBuExportEingrenzung(FiBu.FiBuExportFilter.ModulOption.Debitoren, FiBu.FiBuExportFensterModus.GoBMModus)
+                Me.panelFormHolder.SubForm = New FiBu.FiBuExportEingrenzung(FiBu.FiBuExportFilter.ModulOption.Debitoren, FiBu.FiBuExportFensterModus.GoBDFestschreiben)
         End Select
     End Sub
 
@@ -285,7 +285,7 @@ Public Class DebiVerw
         End Get
     End Property
 
-    Public ReadOnly Property IsVisible() As Boolean
+    Public ReadOnly Property IsVisible() As Boolean Implements FiBu.FiBuConnect.IDebiVerwBase.IsVisible
         Get
             Return Visible
         End Get

@@ -221,7 +221,7 @@ Partial Class DebiVerwBuchung
         Me.txtExtBemerkung.EvrovanDataBoundProzentBox = False
         Me.txtExtBemerkung.EvrovanFormatEnabled = False
         Me.txtExtBemerkung.EvrovanFormatString = "#,##0.00"
-        Me.txtExtBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Normal
+        Me.txtExtBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtExtBemerkung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtExtBemerkung.EvrovanOnFocusTextSelected = False
         Me.txtExtBemerkung.EvrovanProzentAusgabeAktivieren = False

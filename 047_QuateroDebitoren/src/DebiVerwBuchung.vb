@@ -63,7 +63,7 @@ Public Class DebiVerwBuchung
         ' that call.
         SqlRe.DataTable.Columns("Bemerkung").DefaultValue = ""
         SqlRe.DataTable.Columns("KontoEvrovan").DefaultValue = FiBuKonten.D_SCHLUSSRECHNUNG
-        SqlRe.DataTable.Columns("KontoFiBu").DefaultValue = FiBuKonten.GetDebitorFiBuKonto(DebitorEvrovanKonto.Schluss)
+        SqlRe.DataTable.Columns("KontoFiBu").DefaultValue = FiBuKonten.GetDebitorFiBuKonto(DebitorEvrovanKonto.Schlussrechnung)
         SqlRe.DataTable.Columns("OPBerechnung").DefaultValue = True
         SqlRe.DataTable.Columns("FiBuGebucht").DefaultValue = False
 
@@ -142,7 +142,7 @@ Public Class DebiVerwBuchung
     Private Sub cmbKontoEvrovan_SelectedValueChanged(sender As Object, e As System.EventArgs) Handles cmbKontoEvrovan.SelectedValueChanged
         cmbKontoEvrovan.SelectedText = cmbKontoEvrovan.Text
         ' Choosing an internal account overwrites any counter account entered by hand.
-        cmbGegenKonto.Text = FiBuKonten.GetFiBuKonto(cmbKontoEvrovan.Text, FiBuKontenModul.Debitoren)
+        cmbGegenKonto.Text = FiBuKonten.GetFiBuKonto(cmbKontoEvrovan.Text, FiBuKontenModul.Debitor)
     End Sub
 
     Private Sub txtBetrag_Leave(sender As System.Object, e As System.EventArgs) Handles txtBetrag.Leave

@@ -111,7 +111,7 @@ Partial Class DebiVerwCheckRechnummern
         Me.txtMuster.EvrovanDataBoundProzentBox = False
         Me.txtMuster.EvrovanFormatEnabled = False
         Me.txtMuster.EvrovanFormatString = "#,#0.0"
-        Me.txtMuster.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanFormatText
+        Me.txtMuster.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtMuster.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMuster.EvrovanOnFocusTextSelected = False
         Me.txtMuster.EvrovanProzentAusgabeAktivieren = False

@@ -194,7 +194,7 @@ Public Class DebiVerwCheckRechnummern
         Dim myExcelCon As New Basis.ExcelCon
         Dim FeldFormatColl As New ExcelConFeldFormatCollection
         If myExcelCon.CheckExcel = True Then
-            Dim FeldFormat As New ExcelConFeldFormat("RechNr", "", UtilDatentyp.UtilString)
+            Dim FeldFormat As New ExcelConFeldFormat("RechNr", "", UtilDatentyp.TypString)
             FeldFormatColl.Add(FeldFormat)
             myExcelCon.FeldFormatColl = FeldFormatColl
             myExcelCon.NewWorkbook(Nothing)

@@ -243,7 +243,7 @@ Partial Class DebiVerwGutschriftAuswahl
         Me.txtRest.EvrovanDataBoundProzentBox = False
         Me.txtRest.EvrovanFormatEnabled = True
         Me.txtRest.EvrovanFormatString = "#,##0.00"
-        Me.txtRest.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtRest.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRest.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRest.EvrovanOnFocusTextSelected = False
         Me.txtRest.EvrovanProzentAusgabeAktivieren = False
@@ -261,7 +261,7 @@ Partial Class DebiVerwGutschriftAuswahl
         Me.txtGutschrift.EvrovanDataBoundProzentBox = False
         Me.txtGutschrift.EvrovanFormatEnabled = True
         Me.txtGutschrift.EvrovanFormatString = "#,##0.00"
-        Me.txtGutschrift.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtGutschrift.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtGutschrift.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGutschrift.EvrovanOnFocusTextSelected = False
         Me.txtGutschrift.EvrovanProzentAusgabeAktivieren = False
@@ -279,7 +279,7 @@ Partial Class DebiVerwGutschriftAuswahl
         Me.txtOPBetrag.EvrovanDataBoundProzentBox = False
         Me.txtOPBetrag.EvrovanFormatEnabled = True
         Me.txtOPBetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtOPBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtOPBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtOPBetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtOPBetrag.EvrovanOnFocusTextSelected = False
         Me.txtOPBetrag.EvrovanProzentAusgabeAktivieren = False
@@ -330,7 +330,7 @@ Partial Class DebiVerwGutschriftAuswahl
         Me.Name = "DebiVerwGutschriftAuswahl"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SelectLeftTop
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPosition
         Me.Text = "Gutschriften Auswahl"
         Me.TopMost = True
         Me.grpGutschriften.ResumeLayout(False)

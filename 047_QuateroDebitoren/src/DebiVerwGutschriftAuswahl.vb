@@ -96,9 +96,9 @@ Public Class DebiVerwGutschriftAuswahl
         grdAuswahl.Columns.Item("VorgNr").Visible = False
 
         'Formatierung
-        grdAuswahl.SetColumnFormat("Auswahl", Quatero.Controls.EvrovanDataGridViewColumnFormat.Bool)
-        grdAuswahl.SetColumnFormat("VerbuchBetrag", Quatero.Controls.EvrovanDataGridViewColumnFormat.Double)
-        grdAuswahl.SetColumnFormat("GsBetrag", Quatero.Controls.EvrovanDataGridViewColumnFormat.Double)
+        grdAuswahl.SetColumnFormat("Auswahl", Quatero.Controls.EvrovanDataGridViewColumnFormat.AuswahlFeld)
+        grdAuswahl.SetColumnFormat("VerbuchBetrag", Quatero.Controls.EvrovanDataGridViewColumnFormat.Betrag)
+        grdAuswahl.SetColumnFormat("GsBetrag", Quatero.Controls.EvrovanDataGridViewColumnFormat.Betrag)
 
     End Sub
 

@@ -111,7 +111,7 @@ Partial Class DebiVerwGutschriftenVerw
         Me.SplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.SplitContainer1.EvrovanSCPanel2MinSize = 700
         Me.SplitContainer1.EvrovanSCSplitterRegistryKey = "DebiGsVerw_SplitContainer1"
-        Me.SplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.Dateiname
+        Me.SplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.SplitContainer1.EvrovanSplitterLineEnabled = True
         Me.SplitContainer1.TabIndex = 1
         '
@@ -167,7 +167,7 @@ Partial Class DebiVerwGutschriftenVerw
         Me.btnMenue.Location = New System.Drawing.Point(210, 8)
         Me.btnMenue.Name = "btnMenue"
         Me.btnMenue.Size = New System.Drawing.Size(26, 24)
-        Me.btnMenue.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnMenue.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnMenue.EvrovanClickOnEnter = False
         Me.btnMenue.EvrovanImageKey = "DropDown"
         Me.btnMenue.TabIndex = 19
@@ -183,7 +183,7 @@ Partial Class DebiVerwGutschriftenVerw
         Me.txtSuchBegriff.EvrovanDataBoundProzentBox = False
         Me.txtSuchBegriff.EvrovanFormatEnabled = False
         Me.txtSuchBegriff.EvrovanFormatString = "#,##0.00"
-        Me.txtSuchBegriff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtSuchBegriff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSuchBegriff.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSuchBegriff.EvrovanOnFocusTextSelected = False
         Me.txtSuchBegriff.EvrovanProzentAusgabeAktivieren = False
@@ -228,7 +228,7 @@ Partial Class DebiVerwGutschriftenVerw
         Me.grdKunden.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn3)
         Me.grdKunden.EvrovanDGVEditColumns = Nothing
         Me.grdKunden.EvrovanDGVRegistryKey = "DebiGsVerw_grdKunden"
-        Me.grdKunden.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.DeaktiviertDefault
+        Me.grdKunden.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdKunden.EvrovanDGVStyle = True
         Me.grdKunden.TabIndex = 0
         '
@@ -241,7 +241,7 @@ Partial Class DebiVerwGutschriftenVerw
         Me.btnGutschriftAusb.Location = New System.Drawing.Point(168, 522)
         Me.btnGutschriftAusb.Name = "btnGutschriftAusb"
         Me.btnGutschriftAusb.Size = New System.Drawing.Size(152, 24)
-        Me.btnGutschriftAusb.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnGutschriftAusb.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnGutschriftAusb.EvrovanClickOnEnter = True
         Me.btnGutschriftAusb.EvrovanImageKey = "BuchenRueck"
         Me.btnGutschriftAusb.TabIndex = 31
@@ -256,7 +256,7 @@ Partial Class DebiVerwGutschriftenVerw
         Me.btnGutschriftVerb.Location = New System.Drawing.Point(11, 522)
         Me.btnGutschriftVerb.Name = "btnGutschriftVerb"
         Me.btnGutschriftVerb.Size = New System.Drawing.Size(151, 24)
-        Me.btnGutschriftVerb.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnGutschriftVerb.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnGutschriftVerb.EvrovanClickOnEnter = True
         Me.btnGutschriftVerb.EvrovanImageKey = "BuchenAuf"
         Me.btnGutschriftVerb.TabIndex = 30
@@ -284,7 +284,7 @@ Partial Class DebiVerwGutschriftenVerw
         Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = "DebiGsVerw_Splitt1"
-        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.Default
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.EvrovanSplitContainer1.TabIndex = 5
         '
         'GroupBox1
@@ -351,7 +351,7 @@ Partial Class DebiVerwGutschriftenVerw
         Me.grdOffeneGs.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn9)
         Me.grdOffeneGs.EvrovanDGVEditColumns = Nothing
         Me.grdOffeneGs.EvrovanDGVRegistryKey = "DebiGsVerw_grdOffeneGs"
-        Me.grdOffeneGs.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.RegKeySetting
+        Me.grdOffeneGs.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdOffeneGs.EvrovanDGVShowColumnsMenue = False
         Me.grdOffeneGs.EvrovanDGVStyle = True
         Me.grdOffeneGs.TabIndex = 2
@@ -375,7 +375,7 @@ Partial Class DebiVerwGutschriftenVerw
         Me.EvrovanSplitContainer2.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer2.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer2.EvrovanSCSplitterRegistryKey = "DebiGsVerw_Splitt2"
-        Me.EvrovanSplitContainer2.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.Default
+        Me.EvrovanSplitContainer2.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.EvrovanSplitContainer2.TabIndex = 0
         '
         'GroupBox2
@@ -442,7 +442,7 @@ Partial Class DebiVerwGutschriftenVerw
         Me.grdOffeneRech.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn15)
         Me.grdOffeneRech.EvrovanDGVEditColumns = Nothing
         Me.grdOffeneRech.EvrovanDGVRegistryKey = "DebiGsVerw_grdOffeneRech"
-        Me.grdOffeneRech.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.RegKeySetting
+        Me.grdOffeneRech.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdOffeneRech.EvrovanDGVShowColumnsMenue = False
         Me.grdOffeneRech.EvrovanDGVStyle = True
         Me.grdOffeneRech.TabIndex = 2
@@ -511,7 +511,7 @@ Partial Class DebiVerwGutschriftenVerw
         Me.grdVerbGs.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn21)
         Me.grdVerbGs.EvrovanDGVEditColumns = Nothing
         Me.grdVerbGs.EvrovanDGVRegistryKey = "DebiGsVerw_grdVerbGs"
-        Me.grdVerbGs.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.RegKeySetting
+        Me.grdVerbGs.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdVerbGs.EvrovanDGVShowColumnsMenue = False
         Me.grdVerbGs.EvrovanDGVStyle = True
         Me.grdVerbGs.TabIndex = 2

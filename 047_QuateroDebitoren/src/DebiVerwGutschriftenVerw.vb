@@ -46,7 +46,7 @@ Public Class DebiVerwGutschriftenVerw
         bNavGrdKunden.BindingSource = bs
 
         grdKunden.DataSource = bs
-        grdKunden.SetColumnFormat("GsBetrag", EvrovanDataGridViewColumnFormat.Waehrung)
+        grdKunden.SetColumnFormat("GsBetrag", Quatero.Controls.EvrovanDataGridViewColumnFormat.Betrag)
         ' The loaded list must contain a GsBetrag column. Otherwise Columns returns Nothing and
         ' setting the header throws.
         grdKunden.Columns("GsBetrag").HeaderText = "offener GsBetrag"
@@ -56,16 +56,16 @@ Public Class DebiVerwGutschriftenVerw
     Private Sub ShowDetails(ByVal KdNr As Integer)
         grdOffeneGs.DataSource = DebiConnect.GetDebitoren_GutschriftenAuswahl(DebiVerwGutschriftenAuswahlOption.OffeneGutschriften, KdNr)
         grdOffeneGs.Columns("GsNr").HeaderText = "GsNr/RechNr"
-        grdOffeneGs.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.Datum)
-        grdOffeneGs.SetColumnFormat("GsBetrag", EvrovanDataGridViewColumnFormat.Waehrung)
+        grdOffeneGs.SetColumnFormat("Datum", Quatero.Controls.EvrovanDataGridViewColumnFormat.Datum)
+        grdOffeneGs.SetColumnFormat("GsBetrag", Quatero.Controls.EvrovanDataGridViewColumnFormat.Betrag)
 
         grdOffeneRech.DataSource = DebiConnect.GetOffeneDebitoren(KdNr)
-        grdOffeneRech.SetColumnFormat("RechDatum", EvrovanDataGridViewColumnFormat.Datum)
-        grdOffeneRech.SetColumnFormat("OPBetrag", EvrovanDataGridViewColumnFormat.Waehrung)
+        grdOffeneRech.SetColumnFormat("RechDatum", Quatero.Controls.EvrovanDataGridViewColumnFormat.Datum)
+        grdOffeneRech.SetColumnFormat("OPBetrag", Quatero.Controls.EvrovanDataGridViewColumnFormat.Betrag)
 
         grdVerbGs.DataSource = DebiConnect.GetDebitoren_GutschriftenAuswahl(DebiVerwGutschriftenAuswahlOption.VerrechneteGutschriften, KdNr)
-        grdVerbGs.SetColumnFormat("VerbDatum", EvrovanDataGridViewColumnFormat.Datum)
-        grdVerbGs.SetColumnFormat("GsBetrag", EvrovanDataGridViewColumnFormat.Waehrung)
+        grdVerbGs.SetColumnFormat("VerbDatum", Quatero.Controls.EvrovanDataGridViewColumnFormat.Datum)
+        grdVerbGs.SetColumnFormat("GsBetrag", Quatero.Controls.EvrovanDataGridViewColumnFormat.Betrag)
     End Sub
 
     Private Sub txtSuchBegriff_KeyDown(sender As Object, e As KeyEventArgs) Handles txtSuchBegriff.KeyDown
@@ -213,7 +213,7 @@ Public Class DebiVerwGutschriftenVerw
         Dim RechNr As String = UtilString.NZ(grdOffeneRech.SelectedRows(0).Cells("RechNr").Value)
 
         DebiConnect.Debitoren_Gutschrift_Verbuchen(GsNr, RechNr)
-        EvrovanMsgBox.Show("Gutschrift erfolgreich verbucht!", Quatero.Basis.Forms.EvrovanMsgBoxStyle.GrünShort, "", "", "DebiGsVerw", "GutschriftVerbuchen")
+        EvrovanMsgBox.Show("Gutschrift erfolgreich verbucht!", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly, "", "", "DebiGsVerw", "GutschriftVerbuchen")
         ShowDetails(m_KdNr)
     End Sub
 
@@ -236,7 +236,7 @@ Public Class DebiVerwGutschriftenVerw
         End If
 
         DebiConnect.Debitoren_GutschriftAusbuchen(RechNr, GsNr, GsBetrag)
-        EvrovanMsgBox.Show("Gutschrift erfolgreich ausgebucht!", Quatero.Basis.Forms.EvrovanMsgBoxStyle.GrünShort, "", "", "DebiGsVerw", "GutschriftAusbuchen")
+        EvrovanMsgBox.Show("Gutschrift erfolgreich ausgebucht!", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly, "", "", "DebiGsVerw", "GutschriftAusbuchen")
         ShowDetails(m_KdNr)
     End Sub
 

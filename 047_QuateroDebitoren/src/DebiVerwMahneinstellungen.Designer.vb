@@ -124,7 +124,7 @@ Partial Class DebiVerwMahneinstellungen
         Me.txtZinsen_3.EvrovanDataBoundProzentBox = False
         Me.txtZinsen_3.EvrovanFormatEnabled = True
         Me.txtZinsen_3.EvrovanFormatString = "#,##0.00"
-        Me.txtZinsen_3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanCurrency
+        Me.txtZinsen_3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtZinsen_3.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtZinsen_3.EvrovanOnFocusTextSelected = False
         Me.txtZinsen_3.EvrovanProzentAusgabeAktivieren = False
@@ -142,7 +142,7 @@ Partial Class DebiVerwMahneinstellungen
         Me.txtGebühren_3.EvrovanDataBoundProzentBox = False
         Me.txtGebühren_3.EvrovanFormatEnabled = True
         Me.txtGebühren_3.EvrovanFormatString = "#,##0.00"
-        Me.txtGebühren_3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanCurrency
+        Me.txtGebühren_3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtGebühren_3.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGebühren_3.EvrovanOnFocusTextSelected = False
         Me.txtGebühren_3.EvrovanProzentAusgabeAktivieren = False
@@ -160,7 +160,7 @@ Partial Class DebiVerwMahneinstellungen
         Me.txtKrenztage_3.EvrovanDataBoundProzentBox = False
         Me.txtKrenztage_3.EvrovanFormatEnabled = False
         Me.txtKrenztage_3.EvrovanFormatString = "#,##0.00"
-        Me.txtKrenztage_3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanCurrency
+        Me.txtKrenztage_3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtKrenztage_3.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtKrenztage_3.EvrovanOnFocusTextSelected = False
         Me.txtKrenztage_3.EvrovanProzentAusgabeAktivieren = False
@@ -178,7 +178,7 @@ Partial Class DebiVerwMahneinstellungen
         Me.txtZinsen_2.EvrovanDataBoundProzentBox = False
         Me.txtZinsen_2.EvrovanFormatEnabled = True
         Me.txtZinsen_2.EvrovanFormatString = "#,##0.00"
-        Me.txtZinsen_2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanCurrency
+        Me.txtZinsen_2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtZinsen_2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtZinsen_2.EvrovanOnFocusTextSelected = False
         Me.txtZinsen_2.EvrovanProzentAusgabeAktivieren = False
@@ -196,7 +196,7 @@ Partial Class DebiVerwMahneinstellungen
         Me.txtGebühren_2.EvrovanDataBoundProzentBox = False
         Me.txtGebühren_2.EvrovanFormatEnabled = True
         Me.txtGebühren_2.EvrovanFormatString = "#,##0.00"
-        Me.txtGebühren_2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanCurrency
+        Me.txtGebühren_2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtGebühren_2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGebühren_2.EvrovanOnFocusTextSelected = False
         Me.txtGebühren_2.EvrovanProzentAusgabeAktivieren = False
@@ -214,7 +214,7 @@ Partial Class DebiVerwMahneinstellungen
         Me.txtKrenztage_2.EvrovanDataBoundProzentBox = False
         Me.txtKrenztage_2.EvrovanFormatEnabled = False
         Me.txtKrenztage_2.EvrovanFormatString = "#,##0.00"
-        Me.txtKrenztage_2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanCurrency
+        Me.txtKrenztage_2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtKrenztage_2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtKrenztage_2.EvrovanOnFocusTextSelected = False
         Me.txtKrenztage_2.EvrovanProzentAusgabeAktivieren = False
@@ -262,7 +262,7 @@ Partial Class DebiVerwMahneinstellungen
         Me.txtZinsen_1.EvrovanDataBoundProzentBox = False
         Me.txtZinsen_1.EvrovanFormatEnabled = True
         Me.txtZinsen_1.EvrovanFormatString = "#,##0.00"
-        Me.txtZinsen_1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanCurrency
+        Me.txtZinsen_1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtZinsen_1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtZinsen_1.EvrovanOnFocusTextSelected = False
         Me.txtZinsen_1.EvrovanProzentAusgabeAktivieren = False
@@ -280,7 +280,7 @@ Partial Class DebiVerwMahneinstellungen
         Me.txtGebühren_1.EvrovanDataBoundProzentBox = False
         Me.txtGebühren_1.EvrovanFormatEnabled = True
         Me.txtGebühren_1.EvrovanFormatString = "#,##0.00"
-        Me.txtGebühren_1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanCurrency
+        Me.txtGebühren_1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtGebühren_1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGebühren_1.EvrovanOnFocusTextSelected = False
         Me.txtGebühren_1.EvrovanProzentAusgabeAktivieren = False
@@ -298,7 +298,7 @@ Partial Class DebiVerwMahneinstellungen
         Me.txtKrenztage_1.EvrovanDataBoundProzentBox = False
         Me.txtKrenztage_1.EvrovanFormatEnabled = False
         Me.txtKrenztage_1.EvrovanFormatString = "#,##0.00"
-        Me.txtKrenztage_1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanCurrency
+        Me.txtKrenztage_1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtKrenztage_1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtKrenztage_1.EvrovanOnFocusTextSelected = False
         Me.txtKrenztage_1.EvrovanProzentAusgabeAktivieren = False
@@ -369,7 +369,7 @@ Partial Class DebiVerwMahneinstellungen
         Me.VorgabeRadGroup1.VorgabeKey = "DebiMahn_VorgangAnschrift"
         Me.VorgabeRadGroup1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
         Me.VorgabeRadGroup1.VorgabeSelectedValue = -1
-        Me.VorgabeRadGroup1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.UserGruppe
+        Me.VorgabeRadGroup1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanRadioButton4
         '
@@ -412,7 +412,7 @@ Partial Class DebiVerwMahneinstellungen
             "atum berechnet."
         Me.VorgabeCheckBox2.VorgabeKey = "DebiMahn_VerzugszinsenNeuBerech"
         Me.VorgabeCheckBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.UserGruppe
+        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'grpMahngebühren
         '
@@ -429,7 +429,7 @@ Partial Class DebiVerwMahneinstellungen
         Me.grpMahngebühren.VorgabeKey = "MahngebührenBerechnung"
         Me.grpMahngebühren.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
         Me.grpMahngebühren.VorgabeSelectedValue = -1
-        Me.grpMahngebühren.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.UserGruppe
+        Me.grpMahngebühren.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanRadioButton2
         '
@@ -484,7 +484,7 @@ Partial Class DebiVerwMahneinstellungen
         Me.VorgabeCheckBox1.VorgabeInfoText = "Das externe Bemerkung Feld auf die Mahnung drucken."
         Me.VorgabeCheckBox1.VorgabeKey = "chkMitExtBemerkung"
         Me.VorgabeCheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.UserGruppe
+        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'VorgabeRadMahnSachbearbeiter
         '
@@ -500,7 +500,7 @@ Partial Class DebiVerwMahneinstellungen
         Me.VorgabeRadMahnSachbearbeiter.VorgabeKey = "MahnungSachbearbeiterEinstellungen"
         Me.VorgabeRadMahnSachbearbeiter.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
         Me.VorgabeRadMahnSachbearbeiter.VorgabeSelectedValue = -1
-        Me.VorgabeRadMahnSachbearbeiter.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.UserGruppe
+        Me.VorgabeRadMahnSachbearbeiter.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanRadioButton1
         '
@@ -553,7 +553,7 @@ Partial Class DebiVerwMahneinstellungen
         Me.chkExtBemerkung.VorgabeInfoText = "Über neue schnellere .Net Druckengine die Mahnungen drucken."
         Me.chkExtBemerkung.VorgabeKey = "DebiMahn_NetDrke"
         Me.chkExtBemerkung.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.chkExtBemerkung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.UserGruppe
+        Me.chkExtBemerkung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'DebiVerwMahneinstellungen
         '

@@ -98,7 +98,7 @@ Partial Class DebiVerwMahnungDrucken
         Me.btnDrucken.Location = New System.Drawing.Point(694, 310)
         Me.btnDrucken.Name = "btnDrucken"
         Me.btnDrucken.Size = New System.Drawing.Size(105, 32)
-        Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Fixed70x32
+        Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnDrucken.EvrovanClickOnEnter = False
         Me.btnDrucken.EvrovanImageKey = "Drucken"
         Me.btnDrucken.TabIndex = 38
@@ -114,7 +114,7 @@ Partial Class DebiVerwMahnungDrucken
         Me.btnVorschau.Location = New System.Drawing.Point(583, 310)
         Me.btnVorschau.Name = "btnVorschau"
         Me.btnVorschau.Size = New System.Drawing.Size(105, 32)
-        Me.btnVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Fixed70x32
+        Me.btnVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnVorschau.EvrovanClickOnEnter = False
         Me.btnVorschau.EvrovanImageKey = "Vorschau"
         Me.btnVorschau.TabIndex = 37
@@ -309,7 +309,7 @@ Partial Class DebiVerwMahnungDrucken
         Me.grdMahnung.EvrovanDGVDefaultColumns.Add(CSDGVC23)
         Me.grdMahnung.EvrovanDGVEditColumns = Nothing
         Me.grdMahnung.EvrovanDGVRegistryKey = "DebiVerwMahnungDrucken_grdMahnung"
-        Me.grdMahnung.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdMahnung.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdMahnung.EvrovanDGVStyle = True
         Me.grdMahnung.TabIndex = 0
         '
@@ -321,7 +321,7 @@ Partial Class DebiVerwMahnungDrucken
         Me.btnEinstellungen.Location = New System.Drawing.Point(11, 310)
         Me.btnEinstellungen.Name = "btnEinstellungen"
         Me.btnEinstellungen.Size = New System.Drawing.Size(105, 32)
-        Me.btnEinstellungen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Fixed70x32
+        Me.btnEinstellungen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnEinstellungen.EvrovanClickOnEnter = False
         Me.btnEinstellungen.EvrovanImageKey = "Einstellungen"
         Me.btnEinstellungen.TabIndex = 41
@@ -391,7 +391,7 @@ Partial Class DebiVerwMahnungDrucken
         Me.Name = "DebiVerwMahnungDrucken"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.[Default]
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.Text = "Mahnung Drucken"
         CType(Me.bs, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.bNavAuswahl, System.ComponentModel.ISupportInitialize).EndInit()

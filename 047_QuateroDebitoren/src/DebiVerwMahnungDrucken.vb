@@ -31,7 +31,7 @@ Public Class DebiVerwMahnungDrucken
 
         Dim dt As DataTable
         ' Lists only program users and leaves out the entry named 'Alle'.
-        dt = SqlConnector.GetData("SELECT pm_Ressourcen.RessourceID, pm_Ressourcen.Bezeichnung  FROM pm_Ressourcen  WHERE ((pm_Ressourcen.IstProgBenutzer <> 0) AND (pm_Ressourcen.Bezeichnung <> 'Alle'))  ORDER BY pm_Ressourcen.Bezeichnung")
+        dt = DebiConnect.SqlConnector.GetData("SELECT pm_Ressourcen.RessourceID, pm_Ressourcen.Bezeichnung  FROM pm_Ressourcen  WHERE ((pm_Ressourcen.IstProgBenutzer <> 0) AND (pm_Ressourcen.Bezeichnung <> 'Alle'))  ORDER BY pm_Ressourcen.Bezeichnung")
         cmbSachbearbeiter.DataSource = dt
         cmbSachbearbeiter.DisplayMember = "Bezeichnung"
         cmbSachbearbeiter.ValueMember = "RessourceID"
@@ -43,7 +43,7 @@ Public Class DebiVerwMahnungDrucken
 
     Private Sub ShowData()
         ' Only rows queued for this workstation are listed.
-        Dim AuswahlDt As DataTable = SqlConnector.GetData("SELECT * FROM DebiVerw_MahnungDrucken_Auswahl WHERE RechnerId='" & SqlConnector.GetSqlComputerId & "'")
+        Dim AuswahlDt As DataTable = DebiConnect.SqlConnector.GetData("SELECT * FROM DebiVerw_MahnungDrucken_Auswahl WHERE RechnerId='" & DebiConnect.SqlConnector.GetSqlComputerId & "'")
         bs.DataSource = AuswahlDt
         bNavAuswahl.BindingSource = bs
 
@@ -57,17 +57,17 @@ Public Class DebiVerwMahnungDrucken
         'Spaltenformate
         grdMahnung.Columns("Mahnstufe").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter 'Zentriert
 
-        grdMahnung.SetColumnFormat("RechDatum", EvrovanDataGridViewColumnFormat.fmtDate) 'Datum
-        grdMahnung.SetColumnFormat("MahnDatum", EvrovanDataGridViewColumnFormat.fmtDate) 'Datum
-        grdMahnung.SetColumnFormat("FälligAm", EvrovanDataGridViewColumnFormat.fmtDate) 'Datum
-        grdMahnung.SetColumnFormat("ZahlDatum", EvrovanDataGridViewColumnFormat.fmtDate) 'Datum
+        grdMahnung.SetColumnFormat("RechDatum", EvrovanDataGridViewColumnFormat.Datum) 'Datum
+        grdMahnung.SetColumnFormat("MahnDatum", EvrovanDataGridViewColumnFormat.Datum) 'Datum
+        grdMahnung.SetColumnFormat("FälligAm", EvrovanDataGridViewColumnFormat.Datum) 'Datum
+        grdMahnung.SetColumnFormat("ZahlDatum", EvrovanDataGridViewColumnFormat.Datum) 'Datum
 
-        grdMahnung.SetColumnFormat("RechBetrag", EvrovanDataGridViewColumnFormat.fmtNumeric_2)
-        grdMahnung.SetColumnFormat("Mahngebühren", EvrovanDataGridViewColumnFormat.fmtNumeric_2)
-        grdMahnung.SetColumnFormat("ZahlungBisher", EvrovanDataGridViewColumnFormat.fmtNumeric_2)
-        grdMahnung.SetColumnFormat("OPBetrag", EvrovanDataGridViewColumnFormat.fmtNumeric_2)
-        grdMahnung.SetColumnFormat("Mahnkosten_Gebührbetrag", EvrovanDataGridViewColumnFormat.fmtNumeric_2)
-        grdMahnung.SetColumnFormat("Mahnkosten_Verzugszinsbetrag", EvrovanDataGridViewColumnFormat.fmtNumeric_2)
+        grdMahnung.SetColumnFormat("RechBetrag", EvrovanDataGridViewColumnFormat.Betrag)
+        grdMahnung.SetColumnFormat("Mahngebühren", EvrovanDataGridViewColumnFormat.Betrag)
+        grdMahnung.SetColumnFormat("ZahlungBisher", EvrovanDataGridViewColumnFormat.Betrag)
+        grdMahnung.SetColumnFormat("OPBetrag", EvrovanDataGridViewColumnFormat.Betrag)
+        grdMahnung.SetColumnFormat("Mahnkosten_Gebührbetrag", EvrovanDataGridViewColumnFormat.Betrag)
+        grdMahnung.SetColumnFormat("Mahnkosten_Verzugszinsbetrag", EvrovanDataGridViewColumnFormat.Betrag)
     End Sub
 
     Private Sub SetSachbearbeiterAnsicht()
@@ -98,7 +98,7 @@ Public Class DebiVerwMahnungDrucken
             Dim Mahndrucken As New evrovanMahnungenDrucken(App.ProgPfad.LokalerPfad, App.ProgPfad.DatenPfad)
             ' Both dates fall back to the same defaults that LoadFormular sets: today plus 10
             ' days, and today. MahnungGedruckt runs once for each printed customer.
-            Mahndrucken.DebiVerw_MahnungDrucken(Vorschau, MahnungVorlage, cmbSachbearbeiter.Text, SqlConnector.GetSqlComputerId, UtilDate.NZ(txtLetzteFrist.Text, Date.Today.AddDays(10)), UtilDate.NZ(txtZahlungBerücksichtigt.Text, Date.Today), AddressOf MahnungGedruckt, AddressOf MahnungDruckVorschauGeschlossen)
+            Mahndrucken.DebiVerw_MahnungDrucken(Vorschau, MahnungVorlage, cmbSachbearbeiter.Text, DebiConnect.SqlConnector.GetSqlComputerId, UtilDate.NZ(txtLetzteFrist.Text, Date.Today.AddDays(10)), UtilDate.NZ(txtZahlungBerücksichtigt.Text, Date.Today), AddressOf MahnungGedruckt, AddressOf MahnungDruckVorschauGeschlossen)
             ' Preview keeps the dialog open. MahnungDruckVorschauGeschlossen sets OK once the
             ' preview closes.
             If Vorschau = False Then
@@ -116,7 +116,7 @@ Public Class DebiVerwMahnungDrucken
         ' Never reset, so Gedruckt stays True once any customer has printed.
         m_Gedruckt = True 'Mindistens ein Kunde gedruckt
         ' Flags every row of this customer for this workstation, not just one invoice.
-        SqlConnector.RunSql("UPDATE DebiVerw_MahnungDrucken_Auswahl SET Gedruckt=1 WHERE RechnerId='" & SqlConnector.GetSqlComputerId & "' AND KdNr=" & KdNr)
+        DebiConnect.SqlConnector.RunSql("UPDATE DebiVerw_MahnungDrucken_Auswahl SET Gedruckt=1 WHERE RechnerId='" & DebiConnect.SqlConnector.GetSqlComputerId & "' AND KdNr=" & KdNr)
     End Sub
 
     Private Sub MahnungDruckVorschauGeschlossen()
@@ -124,7 +124,7 @@ Public Class DebiVerwMahnungDrucken
     End Sub
 
     Private Sub btnEinstellungen_Click(sender As System.Object, e As System.EventArgs) Handles btnEinstellungen.Click
-        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Debitor_Mahnung, "Mahnung")
+        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Debitoren, "Mahnung")
         ' The settings dialog may have changed the clerk setting, so the combo's enabled state is
         ' applied again.
         SetSachbearbeiterAnsicht()

@@ -212,9 +212,9 @@ Public Class DebiVerwSicherheiten
         bNavSicherheiten.BindingSource = bs
         grdSicherheiten.DataSource = bs
 
-        grdSicherheiten.SetColumnFormat("Betrag", EvrovanDataGridViewColumnFormat.BetragFormat)
-        grdSicherheiten.SetColumnFormat("BeginnDatum", EvrovanDataGridViewColumnFormat.DatumFormat)
-        grdSicherheiten.SetColumnFormat("EndeDatum", EvrovanDataGridViewColumnFormat.DatumFormat)
+        grdSicherheiten.SetColumnFormat("Betrag", EvrovanDataGridViewColumnFormat.Betrag)
+        grdSicherheiten.SetColumnFormat("BeginnDatum", EvrovanDataGridViewColumnFormat.Datum)
+        grdSicherheiten.SetColumnFormat("EndeDatum", EvrovanDataGridViewColumnFormat.Datum)
         grdSicherheitenFooter.SetFooterColumnBetragFormat("Betrag")
         grdSicherheitenFooter.Refresh()
         grdSicherheiten.Refresh()
@@ -303,18 +303,18 @@ Public Class DebiVerwSicherheiten
                 ' The amount is always booked as negative whatever its stored sign. For example,
                 ' 1500 or -1500 in the grid both become -1500 on the security account.
                 Debi.BuchungEintragen(KontoTyp, Math.Abs(Betrag) * -1, FiBu.FiBuKonten.GetDebitorFiBuKonto(KontoTyp), Date.Today, "Sicherheit ausgebucht.", True, False, True)
-                EvrovanMsgBox.Show("Sicherheit erfolgreich ausgebucht!", EvrovanMsgBoxStyle.Exclamation)
-                Select Case Basis.Forms.EvrovanMsgBox.Show("Rechnung?", Basis.Forms.EvrovanMsgBoxStyle.Fragezeichen + EvrovanMsgBoxStyle.JaNein, "Zahlungseingang buchen", "Offen lassen", "DebiVerwSicherheiten", "ZahlungBuchen")
-                    Case Basis.Forms.EvrovanMsgBoxResult.Ja
+                EvrovanMsgBox.Show("Sicherheit erfolgreich ausgebucht!", EvrovanMsgBoxStyle.PictureExclamation)
+                Select Case Basis.Forms.EvrovanMsgBox.Show("Rechnung?", Basis.Forms.EvrovanMsgBoxStyle.PictureExclamation + EvrovanMsgBoxStyle.ButtonYesNo, "Zahlungseingang buchen", "Offen lassen", "DebiVerwSicherheiten", "ZahlungBuchen")
+                    Case Basis.Forms.EvrovanMsgBoxResult.EvrovanYes
                         ' The payment uses Betrag with its sign unchanged, unlike the booking out
                         ' above. Only Gewährleistung rows get this question; Bürgschaft rows are
                         ' booked out without a payment.
-                        Debi.BuchungEintragen(Allgemein.DebitorEvrovanKonto.Zahlung, Betrag, FiBu.FiBuKonten.GetDebitorFiBuKonto(Allgemein.DebitorEvrovanKonto.Zahlung), Date.Today, "Sicherheit bezahlt.")
+                        Debi.BuchungEintragen(Allgemein.DebitorEvrovanKonto.Zahlungseingang, Betrag, FiBu.FiBuKonten.GetDebitorFiBuKonto(Allgemein.DebitorEvrovanKonto.Zahlungseingang), Date.Today, "Sicherheit bezahlt.")
                 End Select
             ElseIf KontoTyp = Allgemein.DebitorEvrovanKonto.Bürgschaft Then
                 ' Bürgschaft passes False where Gewährleistung passes True in the sixth argument.
                 Debi.BuchungEintragen(KontoTyp, Math.Abs(Betrag) * -1, FiBu.FiBuKonten.GetDebitorFiBuKonto(KontoTyp), Date.Today, "Bürgschaft ausgebucht.", False, False, True)
-                EvrovanMsgBox.Show("Bürgschaft erfolgreich ausgebucht!", EvrovanMsgBoxStyle.Exclamation)
+                EvrovanMsgBox.Show("Bürgschaft erfolgreich ausgebucht!", EvrovanMsgBoxStyle.PictureExclamation)
             End If
             ' This reloads the current tree selection so the grid reflects the new booking.
             LoadNode()

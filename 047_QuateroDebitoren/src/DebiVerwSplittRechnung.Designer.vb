@@ -119,7 +119,7 @@ Partial Class DebiVerwSplittRechnung
         Me.txtBemerkung4.EvrovanDataBoundProzentBox = False
         Me.txtBemerkung4.EvrovanFormatEnabled = False
         Me.txtBemerkung4.EvrovanFormatString = "#,##0.00"
-        Me.txtBemerkung4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardText
+        Me.txtBemerkung4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBemerkung4.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBemerkung4.EvrovanOnFocusTextSelected = False
         Me.txtBemerkung4.EvrovanProzentAusgabeAktivieren = False
@@ -136,7 +136,7 @@ Partial Class DebiVerwSplittRechnung
         Me.txtBemerkung3.EvrovanDataBoundProzentBox = False
         Me.txtBemerkung3.EvrovanFormatEnabled = False
         Me.txtBemerkung3.EvrovanFormatString = "#,##0.00"
-        Me.txtBemerkung3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardText
+        Me.txtBemerkung3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBemerkung3.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBemerkung3.EvrovanOnFocusTextSelected = False
         Me.txtBemerkung3.EvrovanProzentAusgabeAktivieren = False
@@ -153,7 +153,7 @@ Partial Class DebiVerwSplittRechnung
         Me.txtBemerkung2.EvrovanDataBoundProzentBox = False
         Me.txtBemerkung2.EvrovanFormatEnabled = False
         Me.txtBemerkung2.EvrovanFormatString = "#,##0.00"
-        Me.txtBemerkung2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardText
+        Me.txtBemerkung2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBemerkung2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBemerkung2.EvrovanOnFocusTextSelected = False
         Me.txtBemerkung2.EvrovanProzentAusgabeAktivieren = False
@@ -170,7 +170,7 @@ Partial Class DebiVerwSplittRechnung
         Me.txtBemerkung1.EvrovanDataBoundProzentBox = False
         Me.txtBemerkung1.EvrovanFormatEnabled = False
         Me.txtBemerkung1.EvrovanFormatString = "#,##0.00"
-        Me.txtBemerkung1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardText
+        Me.txtBemerkung1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBemerkung1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBemerkung1.EvrovanOnFocusTextSelected = False
         Me.txtBemerkung1.EvrovanProzentAusgabeAktivieren = False
@@ -187,7 +187,7 @@ Partial Class DebiVerwSplittRechnung
         Me.txtBetrag4.EvrovanDataBoundProzentBox = False
         Me.txtBetrag4.EvrovanFormatEnabled = True
         Me.txtBetrag4.EvrovanFormatString = "#,##0.00"
-        Me.txtBetrag4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardText
+        Me.txtBetrag4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBetrag4.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetrag4.EvrovanOnFocusTextSelected = False
         Me.txtBetrag4.EvrovanProzentAusgabeAktivieren = False
@@ -238,7 +238,7 @@ Partial Class DebiVerwSplittRechnung
         Me.txtBetrag3.EvrovanDataBoundProzentBox = False
         Me.txtBetrag3.EvrovanFormatEnabled = True
         Me.txtBetrag3.EvrovanFormatString = "#,##0.00"
-        Me.txtBetrag3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardText
+        Me.txtBetrag3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBetrag3.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetrag3.EvrovanOnFocusTextSelected = False
         Me.txtBetrag3.EvrovanProzentAusgabeAktivieren = False
@@ -289,7 +289,7 @@ Partial Class DebiVerwSplittRechnung
         Me.txtBetrag2.EvrovanDataBoundProzentBox = False
         Me.txtBetrag2.EvrovanFormatEnabled = True
         Me.txtBetrag2.EvrovanFormatString = "#,##0.00"
-        Me.txtBetrag2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardText
+        Me.txtBetrag2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBetrag2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetrag2.EvrovanOnFocusTextSelected = False
         Me.txtBetrag2.EvrovanProzentAusgabeAktivieren = False
@@ -340,7 +340,7 @@ Partial Class DebiVerwSplittRechnung
         Me.txtBetrag1.EvrovanDataBoundProzentBox = False
         Me.txtBetrag1.EvrovanFormatEnabled = True
         Me.txtBetrag1.EvrovanFormatString = "#,##0.00"
-        Me.txtBetrag1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardText
+        Me.txtBetrag1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBetrag1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetrag1.EvrovanOnFocusTextSelected = False
         Me.txtBetrag1.EvrovanProzentAusgabeAktivieren = False
@@ -356,7 +356,7 @@ Partial Class DebiVerwSplittRechnung
         Me.btnBuchen.Location = New System.Drawing.Point(498, 142)
         Me.btnBuchen.Name = "btnBuchen"
         Me.btnBuchen.Size = New System.Drawing.Size(105, 32)
-        Me.btnBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnBuchen.EvrovanClickOnEnter = False
         Me.btnBuchen.EvrovanImageKey = Nothing
         Me.btnBuchen.TabIndex = 20
@@ -373,7 +373,7 @@ Partial Class DebiVerwSplittRechnung
         Me.txtRestBetrag.EvrovanDataBoundProzentBox = False
         Me.txtRestBetrag.EvrovanFormatEnabled = True
         Me.txtRestBetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtRestBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardText
+        Me.txtRestBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtRestBetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRestBetrag.EvrovanOnFocusTextSelected = False
         Me.txtRestBetrag.EvrovanProzentAusgabeAktivieren = False
@@ -553,7 +553,7 @@ Partial Class DebiVerwSplittRechnung
         Me.txtRestBetragNetto.EvrovanDataBoundProzentBox = False
         Me.txtRestBetragNetto.EvrovanFormatEnabled = True
         Me.txtRestBetragNetto.EvrovanFormatString = "#,##0.00"
-        Me.txtRestBetragNetto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardText
+        Me.txtRestBetragNetto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtRestBetragNetto.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRestBetragNetto.EvrovanOnFocusTextSelected = False
         Me.txtRestBetragNetto.EvrovanProzentAusgabeAktivieren = False
@@ -572,7 +572,7 @@ Partial Class DebiVerwSplittRechnung
         Me.txtBetragNetto4.EvrovanDataBoundProzentBox = False
         Me.txtBetragNetto4.EvrovanFormatEnabled = True
         Me.txtBetragNetto4.EvrovanFormatString = "#,##0.00"
-        Me.txtBetragNetto4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardText
+        Me.txtBetragNetto4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBetragNetto4.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetragNetto4.EvrovanOnFocusTextSelected = False
         Me.txtBetragNetto4.EvrovanProzentAusgabeAktivieren = False
@@ -590,7 +590,7 @@ Partial Class DebiVerwSplittRechnung
         Me.txtBetragNetto3.EvrovanDataBoundProzentBox = False
         Me.txtBetragNetto3.EvrovanFormatEnabled = True
         Me.txtBetragNetto3.EvrovanFormatString = "#,##0.00"
-        Me.txtBetragNetto3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardText
+        Me.txtBetragNetto3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBetragNetto3.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetragNetto3.EvrovanOnFocusTextSelected = False
         Me.txtBetragNetto3.EvrovanProzentAusgabeAktivieren = False
@@ -608,7 +608,7 @@ Partial Class DebiVerwSplittRechnung
         Me.txtBetragNetto2.EvrovanDataBoundProzentBox = False
         Me.txtBetragNetto2.EvrovanFormatEnabled = True
         Me.txtBetragNetto2.EvrovanFormatString = "#,##0.00"
-        Me.txtBetragNetto2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardText
+        Me.txtBetragNetto2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBetragNetto2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetragNetto2.EvrovanOnFocusTextSelected = False
         Me.txtBetragNetto2.EvrovanProzentAusgabeAktivieren = False
@@ -635,7 +635,7 @@ Partial Class DebiVerwSplittRechnung
         Me.txtBetragNetto1.EvrovanDataBoundProzentBox = False
         Me.txtBetragNetto1.EvrovanFormatEnabled = True
         Me.txtBetragNetto1.EvrovanFormatString = "#,##0.00"
-        Me.txtBetragNetto1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardText
+        Me.txtBetragNetto1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBetragNetto1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetragNetto1.EvrovanOnFocusTextSelected = False
         Me.txtBetragNetto1.EvrovanProzentAusgabeAktivieren = False

@@ -248,7 +248,7 @@ Partial Class DebiVerwStapelverarbeitung
         Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn37)
         Me.grdAuswahl.EvrovanDGVEditColumns = Nothing
         Me.grdAuswahl.EvrovanDGVRegistryKey = "DebiVerwStapel_grdauswahl"
-        Me.grdAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdAuswahl.EvrovanEnableSystemContextMenu = False
         Me.grdAuswahl.TabIndex = 0
         '
@@ -341,7 +341,7 @@ Partial Class DebiVerwStapelverarbeitung
         Me.txtIBAN.EvrovanDataBoundProzentBox = False
         Me.txtIBAN.EvrovanFormatEnabled = False
         Me.txtIBAN.EvrovanFormatString = "#,##0.00"
-        Me.txtIBAN.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standard
+        Me.txtIBAN.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtIBAN.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtIBAN.EvrovanOnFocusTextSelected = False
         Me.txtIBAN.EvrovanProzentAusgabeAktivieren = False
@@ -385,7 +385,7 @@ Partial Class DebiVerwStapelverarbeitung
         Me.txtBankGegenkonto.EvrovanDataBoundProzentBox = False
         Me.txtBankGegenkonto.EvrovanFormatEnabled = False
         Me.txtBankGegenkonto.EvrovanFormatString = "#,##0.00"
-        Me.txtBankGegenkonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standard
+        Me.txtBankGegenkonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBankGegenkonto.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBankGegenkonto.EvrovanOnFocusTextSelected = False
         Me.txtBankGegenkonto.EvrovanProzentAusgabeAktivieren = False
@@ -402,7 +402,7 @@ Partial Class DebiVerwStapelverarbeitung
         Me.txtBIC.EvrovanDataBoundProzentBox = False
         Me.txtBIC.EvrovanFormatEnabled = False
         Me.txtBIC.EvrovanFormatString = "#,##0.00"
-        Me.txtBIC.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standard
+        Me.txtBIC.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBIC.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBIC.EvrovanOnFocusTextSelected = False
         Me.txtBIC.EvrovanProzentAusgabeAktivieren = False
@@ -465,7 +465,7 @@ Partial Class DebiVerwStapelverarbeitung
         Me.txtBankkontoNr.EvrovanDataBoundProzentBox = False
         Me.txtBankkontoNr.EvrovanFormatEnabled = False
         Me.txtBankkontoNr.EvrovanFormatString = "#,##0.00"
-        Me.txtBankkontoNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standard
+        Me.txtBankkontoNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBankkontoNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBankkontoNr.EvrovanOnFocusTextSelected = False
         Me.txtBankkontoNr.EvrovanProzentAusgabeAktivieren = False
@@ -483,7 +483,7 @@ Partial Class DebiVerwStapelverarbeitung
         Me.txtBLZ.EvrovanDataBoundProzentBox = False
         Me.txtBLZ.EvrovanFormatEnabled = False
         Me.txtBLZ.EvrovanFormatString = "#,##0.00"
-        Me.txtBLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standard
+        Me.txtBLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBLZ.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBLZ.EvrovanOnFocusTextSelected = False
         Me.txtBLZ.EvrovanProzentAusgabeAktivieren = False
@@ -501,7 +501,7 @@ Partial Class DebiVerwStapelverarbeitung
         Me.txtBankKontoInhaber.EvrovanDataBoundProzentBox = False
         Me.txtBankKontoInhaber.EvrovanFormatEnabled = False
         Me.txtBankKontoInhaber.EvrovanFormatString = "#,##0.00"
-        Me.txtBankKontoInhaber.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standard
+        Me.txtBankKontoInhaber.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBankKontoInhaber.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBankKontoInhaber.EvrovanOnFocusTextSelected = False
         Me.txtBankKontoInhaber.EvrovanProzentAusgabeAktivieren = False
@@ -519,7 +519,7 @@ Partial Class DebiVerwStapelverarbeitung
         Me.txtBankName.EvrovanDataBoundProzentBox = False
         Me.txtBankName.EvrovanFormatEnabled = False
         Me.txtBankName.EvrovanFormatString = "#,##0.00"
-        Me.txtBankName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standard
+        Me.txtBankName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBankName.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBankName.EvrovanOnFocusTextSelected = False
         Me.txtBankName.EvrovanProzentAusgabeAktivieren = False

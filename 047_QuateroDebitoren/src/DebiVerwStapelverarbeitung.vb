@@ -77,8 +77,8 @@ Public Class DebiVerwStapelverarbeitung
         FiBuConnect.FiBuComboSetzenDebiUndAllg(cmbmcSichkonto)
 
         cmbmcSkontokonto.Text = FiBuKonten.GetDebitorFiBuKonto(Quatero.Debitoren.Allgemein.DebitorEvrovanKonto.Skonto, "")
-        cmbmcMindkonto.Text = FiBuKonten.GetDebitorFiBuKonto(Quatero.Debitoren.Allgemein.DebitorEvrovanKonto.Gewaehrleistung, "")
-        cmbmcSichkonto.Text = FiBuKonten.GetDebitorFiBuKonto(Quatero.Debitoren.Allgemein.DebitorEvrovanKonto.Sicherheitszahlung, "")
+        cmbmcMindkonto.Text = FiBuKonten.GetDebitorFiBuKonto(Quatero.Debitoren.Allgemein.DebitorEvrovanKonto.Gewährleistung, "")
+        cmbmcSichkonto.Text = FiBuKonten.GetDebitorFiBuKonto(Quatero.Debitoren.Allgemein.DebitorEvrovanKonto.Sicherheit, "")
 
     End Sub
 
@@ -114,20 +114,20 @@ Public Class DebiVerwStapelverarbeitung
 
         ' Only these columns accept input. All other columns are display only.
         grdAuswahl.EvrovanDGVEditColumns = New String() {"Auswahl", "Zahlbetrag", "SkontoEingabe", "MinderungEingabe", "SicherheitEingabe"}
-        grdAuswahl.SetColumnFormat("Auswahl", EvrovanDataGridViewColumnFormat.IconBigCross)
-        grdAuswahl.SetColumnFormat("Zahlbetrag", EvrovanDataGridViewColumnFormat.Stellen2Komma)
-        grdAuswahl.SetColumnFormat("SkontoEingabe", EvrovanDataGridViewColumnFormat.Stellen2Komma)
-        grdAuswahl.SetColumnFormat("MinderungEingabe", EvrovanDataGridViewColumnFormat.Stellen2Komma)
-        grdAuswahl.SetColumnFormat("SicherheitEingabe", EvrovanDataGridViewColumnFormat.Stellen2Komma)
-        grdAuswahl.SetColumnFormat("Zahlbetrag", EvrovanDataGridViewColumnFormat.Stellen2Komma)
-        grdAuswahl.SetColumnFormat("OPBetrag", EvrovanDataGridViewColumnFormat.Stellen2Komma)
-        grdAuswahl.SetColumnFormat("RechBetrag", EvrovanDataGridViewColumnFormat.Stellen2Komma)
-        grdAuswahl.SetColumnFormat("ZahlungBisher", EvrovanDataGridViewColumnFormat.Stellen2Komma)
-        grdAuswahl.SetColumnFormat("Mahngebühr", EvrovanDataGridViewColumnFormat.Stellen2Komma)
-        grdAuswahl.SetColumnFormat("RechDatum", EvrovanDataGridViewColumnFormat.DatumDeutsch)
-        grdAuswahl.SetColumnFormat("MahnDatum", EvrovanDataGridViewColumnFormat.DatumDeutsch)
-        grdAuswahl.SetColumnFormat("FälligAm", EvrovanDataGridViewColumnFormat.DatumDeutsch)
-        grdAuswahl.SetColumnFormat("ZahlDatum", EvrovanDataGridViewColumnFormat.DatumDeutsch)
+        grdAuswahl.SetColumnFormat("Auswahl", EvrovanDataGridViewColumnFormat.AuswahlFeld)
+        grdAuswahl.SetColumnFormat("Zahlbetrag", EvrovanDataGridViewColumnFormat.Betrag)
+        grdAuswahl.SetColumnFormat("SkontoEingabe", EvrovanDataGridViewColumnFormat.Betrag)
+        grdAuswahl.SetColumnFormat("MinderungEingabe", EvrovanDataGridViewColumnFormat.Betrag)
+        grdAuswahl.SetColumnFormat("SicherheitEingabe", EvrovanDataGridViewColumnFormat.Betrag)
+        grdAuswahl.SetColumnFormat("Zahlbetrag", EvrovanDataGridViewColumnFormat.Betrag)
+        grdAuswahl.SetColumnFormat("OPBetrag", EvrovanDataGridViewColumnFormat.Betrag)
+        grdAuswahl.SetColumnFormat("RechBetrag", EvrovanDataGridViewColumnFormat.Betrag)
+        grdAuswahl.SetColumnFormat("ZahlungBisher", EvrovanDataGridViewColumnFormat.Betrag)
+        grdAuswahl.SetColumnFormat("Mahngebühr", EvrovanDataGridViewColumnFormat.Betrag)
+        grdAuswahl.SetColumnFormat("RechDatum", EvrovanDataGridViewColumnFormat.Datum)
+        grdAuswahl.SetColumnFormat("MahnDatum", EvrovanDataGridViewColumnFormat.Datum)
+        grdAuswahl.SetColumnFormat("FälligAm", EvrovanDataGridViewColumnFormat.Datum)
+        grdAuswahl.SetColumnFormat("ZahlDatum", EvrovanDataGridViewColumnFormat.Datum)
 
         Call LoadFooter()
     End Sub
@@ -303,45 +303,45 @@ Public Class DebiVerwStapelverarbeitung
 
         ' Nothing is exported when Excel is not available.
         If objExcel.CheckExcel() = True Then
-            Dim feldFormat As New ExcelConFeldFormat("RechDatum", "dd.MM.yyyy", UtilDatentyp.DatumDeutsch)
+            Dim feldFormat As New ExcelConFeldFormat("RechDatum", "dd.MM.yyyy", UtilDatentyp.TypDate)
             excelFeldFormCol.Add(feldFormat)
-            feldFormat = New ExcelConFeldFormat("Mahndatum", "dd.MM.yyyy", UtilDatentyp.DatumDeutsch)
+            feldFormat = New ExcelConFeldFormat("Mahndatum", "dd.MM.yyyy", UtilDatentyp.TypDate)
             excelFeldFormCol.Add(feldFormat)
-            feldFormat = New ExcelConFeldFormat("FälligAm", "dd.MM.yyyy", UtilDatentyp.DatumDeutsch)
+            feldFormat = New ExcelConFeldFormat("FälligAm", "dd.MM.yyyy", UtilDatentyp.TypDate)
             excelFeldFormCol.Add(feldFormat)
-            feldFormat = New ExcelConFeldFormat("ZahlDatum", "dd.MM.yyyy", UtilDatentyp.DatumDeutsch)
+            feldFormat = New ExcelConFeldFormat("ZahlDatum", "dd.MM.yyyy", UtilDatentyp.TypDate)
             excelFeldFormCol.Add(feldFormat)
-            feldFormat = New ExcelConFeldFormat("ZahlZiel", "dd.MM.yyyy", UtilDatentyp.DatumDeutsch)
+            feldFormat = New ExcelConFeldFormat("ZahlZiel", "dd.MM.yyyy", UtilDatentyp.TypDate)
             excelFeldFormCol.Add(feldFormat)
-            feldFormat = New ExcelConFeldFormat("KdNr", "", UtilDatentyp.Text)
+            feldFormat = New ExcelConFeldFormat("KdNr", "", UtilDatentyp.TypString)
             excelFeldFormCol.Add(feldFormat)
-            feldFormat = New ExcelConFeldFormat("KdName", "", UtilDatentyp.Text)
+            feldFormat = New ExcelConFeldFormat("KdName", "", UtilDatentyp.TypString)
             excelFeldFormCol.Add(feldFormat)
-            feldFormat = New ExcelConFeldFormat("RechNr", "", UtilDatentyp.Text)
+            feldFormat = New ExcelConFeldFormat("RechNr", "", UtilDatentyp.TypString)
             excelFeldFormCol.Add(feldFormat)
-            feldFormat = New ExcelConFeldFormat("VorgNr", "", UtilDatentyp.Text)
+            feldFormat = New ExcelConFeldFormat("VorgNr", "", UtilDatentyp.TypString)
             excelFeldFormCol.Add(feldFormat)
-            feldFormat = New ExcelConFeldFormat("Zahlbetrag", "#,##0.00", UtilDatentyp.Dezimal2)
+            feldFormat = New ExcelConFeldFormat("Zahlbetrag", "#,##0.00", UtilDatentyp.TypDouble)
             excelFeldFormCol.Add(feldFormat)
-            feldFormat = New ExcelConFeldFormat("SkontoEingabe", "#,##0.00", UtilDatentyp.Dezimal2)
+            feldFormat = New ExcelConFeldFormat("SkontoEingabe", "#,##0.00", UtilDatentyp.TypDouble)
             excelFeldFormCol.Add(feldFormat)
-            feldFormat = New ExcelConFeldFormat("MinderungEingabe", "#,##0.00", UtilDatentyp.Dezimal2)
+            feldFormat = New ExcelConFeldFormat("MinderungEingabe", "#,##0.00", UtilDatentyp.TypDouble)
             excelFeldFormCol.Add(feldFormat)
-            feldFormat = New ExcelConFeldFormat("SicherheitEingabe", "#,##0.00", UtilDatentyp.Dezimal2)
+            feldFormat = New ExcelConFeldFormat("SicherheitEingabe", "#,##0.00", UtilDatentyp.TypDouble)
             excelFeldFormCol.Add(feldFormat)
-            feldFormat = New ExcelConFeldFormat("OPBetrag", "#,##0.00", UtilDatentyp.Dezimal2)
+            feldFormat = New ExcelConFeldFormat("OPBetrag", "#,##0.00", UtilDatentyp.TypDouble)
             excelFeldFormCol.Add(feldFormat)
-            feldFormat = New ExcelConFeldFormat("RechBetrag", "#,##0.00", UtilDatentyp.Dezimal2)
+            feldFormat = New ExcelConFeldFormat("RechBetrag", "#,##0.00", UtilDatentyp.TypDouble)
             excelFeldFormCol.Add(feldFormat)
-            feldFormat = New ExcelConFeldFormat("ZahlungBisher", "#,##0.00", UtilDatentyp.Dezimal2)
+            feldFormat = New ExcelConFeldFormat("ZahlungBisher", "#,##0.00", UtilDatentyp.TypDouble)
             excelFeldFormCol.Add(feldFormat)
-            feldFormat = New ExcelConFeldFormat("Mahngebühr", "#,##0.00", UtilDatentyp.Dezimal2)
+            feldFormat = New ExcelConFeldFormat("Mahngebühr", "#,##0.00", UtilDatentyp.TypDouble)
             excelFeldFormCol.Add(feldFormat)
 
             objExcel.FeldFormatColl = excelFeldFormCol
             ' Hidden grid columns are left out, but every row of the table is exported, marked or
             ' not.
-            objExcel.InvisibleColsColl = Me.grdAuswahl.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.EvrovanDgvName)
+            objExcel.InvisibleColsColl = Me.grdAuswahl.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.Name)
             objExcel.NewWorkbook(Nothing)
             objExcel.Export(DirectCast(bs.DataSource, DataTable), True)
             objExcel.Show()
@@ -599,7 +599,7 @@ Public Class DebiVerwStapelverarbeitung
     Private Function DTAUSschreiben() As Boolean
         Dim intVorlageID As Integer
 
-        If DatenAufbereiten(Quatero.FiBu.BankDTAUS.Ansicht.NichtFestgelegt, intVorlageID) = False Then
+        If DatenAufbereiten(Quatero.FiBu.BankDTAUS.Ansicht.Debitoren, intVorlageID) = False Then
             Return False
         End If
 
@@ -721,9 +721,9 @@ Public Class DebiVerwStapelverarbeitung
 
     Private Function DatenAusgewählt() As Boolean
         ' Zero selected invoices stops the action with a message. Any other count lets it go on.
-        Select Case grdAuswahl.GetAuswahlCount
+        Select Case Quatero.Controls.UtilControls.GetAuswahlCount(grdAuswahl)
             Case 0
-                EvrovanMsgBox.Show("Keine Rechnung ausgewählt!", EvrovanMsgBoxStyle.Error + EvrovanMsgBoxStyle.RdsOK, vbNullString, vbNullString, "DebiVerwStapel", "KeineRechAusgewählt")
+                EvrovanMsgBox.Show("Keine Rechnung ausgewählt!", EvrovanMsgBoxStyle.PictureCritical + EvrovanMsgBoxStyle.ButtonOKOnly, vbNullString, vbNullString, "DebiVerwStapel", "KeineRechAusgewählt")
                 Return False
         End Select
         Return True
@@ -790,8 +790,8 @@ Public Class DebiVerwStapelverarbeitung
             ' The question about raising the dunning level is asked only when the letters were
             ' actually printed.
             If m_MahnungGedruckt Then
-                If EvrovanMsgBox.Show("Ausgewählte Rechnungen Mahnstufe", EvrovanMsgBoxStyle.IconQuestion + EvrovanMsgBoxStyle.RdsYesNo, "Erhöhen", "Nicht erhöhen", "DebiMahnen", "MahnungBuchen") = EvrovanMsgBoxResult.Yes Then
-                    DebiConnect.Debitoren_MahnungenBuchen(FiBuKonten.GetDebitorFiBuKonto(Allgemein.DebitorEvrovanKonto.FaelligeZahlung, ""), DateTime.Today)
+                If EvrovanMsgBox.Show("Ausgewählte Rechnungen Mahnstufe", EvrovanMsgBoxStyle.PictureExclamation + EvrovanMsgBoxStyle.ButtonYesNo, "Erhöhen", "Nicht erhöhen", "DebiMahnen", "MahnungBuchen") = EvrovanMsgBoxResult.EvrovanYes Then
+                    DebiConnect.Debitoren_MahnungenBuchen(FiBuKonten.GetDebitorFiBuKonto(Allgemein.DebitorEvrovanKonto.Mahngebühr, ""), DateTime.Today)
                     ' The data is reloaded so the new levels and fees appear in the grid.
                     ShowData(True) 'Nach dem Speichern die Daten neu laden
                 End If
@@ -810,7 +810,7 @@ Public Class DebiVerwStapelverarbeitung
             If Not SaveData() Then Exit Sub
             If Not DatenAusgewählt() Then Exit Sub
 
-            If EvrovanMsgBox.Show("Mahnstufe wirklich zurücksetzen?", EvrovanMsgBoxStyle.IconQuestion + EvrovanMsgBoxStyle.RdsYesNo + EvrovanMsgBoxStyle.DefaultButton2, "Zurücksetzen", "Nicht zurücksetzen", "DebiStapelver", "Mahnstufe", "Bestätigung") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Mahnstufe wirklich zurücksetzen?", EvrovanMsgBoxStyle.PictureExclamation + EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.DefaultButtonNo, "Zurücksetzen", "Nicht zurücksetzen", "DebiStapelver", "Mahnstufe", "Bestätigung") = EvrovanMsgBoxResult.EvrovanYes Then
                 DebiConnect.Debitoren_MahnstufeZurück()
                 ShowData(True) 'Nach dem Speichern die Daten neu laden
             End If
@@ -827,7 +827,7 @@ Public Class DebiVerwStapelverarbeitung
             If Not SaveData() Then Exit Sub
             If Not DatenAusgewählt() Then Exit Sub
 
-            If EvrovanMsgBox.Show("Mahngebühr bei Auswahl wirklich ausbuchen?", EvrovanMsgBoxStyle.IconQuestion + EvrovanMsgBoxStyle.RdsYesNo + EvrovanMsgBoxStyle.DefaultButton2, "Ausbuchen", "Nicht ausbuchen", "DebiStapelver", "Mahnausbuchen", "Bestätigung") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Mahngebühr bei Auswahl wirklich ausbuchen?", EvrovanMsgBoxStyle.PictureExclamation + EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.DefaultButtonNo, "Ausbuchen", "Nicht ausbuchen", "DebiStapelver", "Mahnausbuchen", "Bestätigung") = EvrovanMsgBoxResult.EvrovanYes Then
                 DebiConnect.Debitoren_MahngebührenAusbuchen()
                 ShowData(True) 'Nach dem Speichern die Daten neu laden
             End If
@@ -850,19 +850,19 @@ Public Class DebiVerwStapelverarbeitung
             ' The SEPA steps run only for format 1, even though the menu shows the SEPA label for
             ' any value other than 0.
             If VorgabeInt.GetVorgabewert("BankAusgabeFormatTyp", 0) = 1 Then
-                If EvrovanMsgBox.Show("Möchten Sie eine Bankeinzugsliste drucken?", EvrovanMsgBoxStyle.IconQuestion + EvrovanMsgBoxStyle.RdsYesNo, "Druckvorschau", "Nicht drucken", "DebiSEPA", "ListeDrucken", "Debitoren SEPA Lastschrift") = EvrovanMsgBoxResult.Yes Then
+                If EvrovanMsgBox.Show("Möchten Sie eine Bankeinzugsliste drucken?", EvrovanMsgBoxStyle.PictureExclamation + EvrovanMsgBoxStyle.ButtonYesNo, "Druckvorschau", "Nicht drucken", "DebiSEPA", "ListeDrucken", "Debitoren SEPA Lastschrift") = EvrovanMsgBoxResult.EvrovanYes Then
                     Dim DruckProvider As DebiDruckProvider = New DebiDruckProvider()
                     DruckProvider.Drucken_Bankeinzugsliste(True)
                 End If
                 ' This is offered only when the written records contain first-time debits.
                 If DebiConnect.GetDebiVerwDTAUS_FirstSequenzCount() > 0 Then
-                    If EvrovanMsgBox.Show("Ersteinzug Lastschriftsätze auf Folgeeinzug setzen?", EvrovanMsgBoxStyle.RdsYesNo, "Folgeinzug setzen", "Ersteinzug belassen", "DebiSEPA", "SequenzÄndern", "Debitoren SEPA Lastschrift") = EvrovanMsgBoxResult.Yes Then
+                    If EvrovanMsgBox.Show("Ersteinzug Lastschriftsätze auf Folgeeinzug setzen?", EvrovanMsgBoxStyle.ButtonYesNo, "Folgeinzug setzen", "Ersteinzug belassen", "DebiSEPA", "SequenzÄndern", "Debitoren SEPA Lastschrift") = EvrovanMsgBoxResult.EvrovanYes Then
                         DebiConnect.DebitorenDTAUSAdressen_SetFirstToRecurrent()
                     End If
                 End If
             End If
             ' No is the default button, so booking the incoming payment needs an explicit Yes.
-            If EvrovanMsgBox.Show("Ausgewählte Rechnungen Zahlungseingang", EvrovanMsgBoxStyle.IconQuestion + EvrovanMsgBoxStyle.RdsYesNo + EvrovanMsgBoxStyle.DefaultButton2, "Buchen", "Nicht buchen", "DebiZahleingang", "DTAUS_ZEBuchen") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Ausgewählte Rechnungen Zahlungseingang", EvrovanMsgBoxStyle.PictureExclamation + EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.DefaultButtonNo, "Buchen", "Nicht buchen", "DebiZahleingang", "DTAUS_ZEBuchen") = EvrovanMsgBoxResult.EvrovanYes Then
                 ZahlungsausgangBuchen(DebiConnect.DebiZahlTyp.DTAUSErstellt)
                 ShowData(True) 'Nach dem Speichern die Daten neu laden
             End If
@@ -890,7 +890,7 @@ Public Class DebiVerwStapelverarbeitung
     End Sub
 
     Protected Sub popUp_LetzteBuchungen_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim frm As Quatero.FiBu.LetzteBuchungen = New Quatero.FiBu.LetzteBuchungen(Quatero.FiBu.LetzteBuchungen.Ansicht.Standard)
+        Dim frm As Quatero.FiBu.LetzteBuchungen = New Quatero.FiBu.LetzteBuchungen(Quatero.FiBu.LetzteBuchungen.Ansicht.Debitorbuchungen)
         Dim Result As DialogResult
         Result = frm.ShowDialog
         ' The grid is reloaded only when the dialog is confirmed with OK.

@@ -86,12 +86,12 @@ Partial Class DebiVerwVorgaben
         Me.cmbAnsichtOption.Name = "cmbAnsichtOption"
         Me.cmbAnsichtOption.Size = New System.Drawing.Size(171, 21)
         Me.cmbAnsichtOption.TabIndex = 28
-        Me.cmbAnsichtOption.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Eintrag1
+        Me.cmbAnsichtOption.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbAnsichtOption.VorgabeDefaultValue = "1"
         Me.cmbAnsichtOption.VorgabeInfoText = "Legt fest was beim Öffnen der Debitoren geladen werden soll."
         Me.cmbAnsichtOption.VorgabeKey = "DebiVerw_UebersichtAnsichtOption"
         Me.cmbAnsichtOption.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.cmbAnsichtOption.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Benutzervorgabe
+        Me.cmbAnsichtOption.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label10
         '
@@ -124,7 +124,7 @@ Partial Class DebiVerwVorgaben
             "gibt erscheint bei Aktivierung ein Auswahlfenster für den Restbetrag."
         Me.VorgabeCheckBox5.VorgabeKey = "DebiVerwZahlungAuswahlSichtbar"
         Me.VorgabeCheckBox5.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.VorgabeCheckBox5.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Benutzervorgabe
+        Me.VorgabeCheckBox5.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label7
         '
@@ -150,7 +150,7 @@ Partial Class DebiVerwVorgaben
             "gezeigt."
         Me.chkLetzteSuchAuswahl.VorgabeKey = "DebiVerw_LetzteSuchAuswahlAnzeigen"
         Me.chkLetzteSuchAuswahl.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.chkLetzteSuchAuswahl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Benutzervorgabe
+        Me.chkLetzteSuchAuswahl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label4
         '
@@ -173,7 +173,7 @@ Partial Class DebiVerwVorgaben
         Me.VorgabeCheckBox4.VorgabeInfoText = "Beim Start vom Debitorenmodul fällige Sicherheiten checken."
         Me.VorgabeCheckBox4.VorgabeKey = "DebiVerw_CheckFälligeSicherheiten"
         Me.VorgabeCheckBox4.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.VorgabeCheckBox4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Benutzervorgabe
+        Me.VorgabeCheckBox4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label3
         '
@@ -197,7 +197,7 @@ Partial Class DebiVerwVorgaben
         Me.VorgabeCheckBox3.VorgabeInfoText = "Debitor anzeigen nach Zahlungseingang."
         Me.VorgabeCheckBox3.VorgabeKey = "DebiVerwUebersicht_AnzeigenNachBuchung"
         Me.VorgabeCheckBox3.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Benutzervorgabe
+        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label2
         '
@@ -221,7 +221,7 @@ Partial Class DebiVerwVorgaben
             "n""."
         Me.VorgabeCheckBox2.VorgabeKey = "DebiVerwUebersicht_NeuNachSpeichern"
         Me.VorgabeCheckBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Benutzervorgabe
+        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'GroupBox3
         '
@@ -266,7 +266,7 @@ Partial Class DebiVerwVorgaben
         Me.chkNetDrke.VorgabeInfoText = "Über neue schnellere .Net Druckengine Listen drucken."
         Me.chkNetDrke.VorgabeKey = "DebiListen_NetDrke"
         Me.chkNetDrke.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programm
-        Me.chkNetDrke.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Programmvorgabe
+        Me.chkNetDrke.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label9
         '
@@ -290,7 +290,7 @@ Partial Class DebiVerwVorgaben
             "überwachung gebucht wurden abhängig vom Zahlbetrag angeglichen."
         Me.VorgabeCheckBox6.VorgabeKey = "DebitorZahlungAutomatischInOÜ"
         Me.VorgabeCheckBox6.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.VorgabeCheckBox6.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Programmvorgabe
+        Me.VorgabeCheckBox6.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label6
         '
@@ -312,7 +312,7 @@ Partial Class DebiVerwVorgaben
         Me.VorgabeTextBox1.VorgabeInfoText = "Toleranz beim Suchen nach einem OPBetrag im Suchmakros Fenster."
         Me.VorgabeTextBox1.VorgabeKey = "DebiBetragSucheToleranz"
         Me.VorgabeTextBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programm
-        Me.VorgabeTextBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Programmvorgabe
+        Me.VorgabeTextBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label5
         '

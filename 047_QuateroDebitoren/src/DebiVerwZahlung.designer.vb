@@ -102,7 +102,7 @@ Partial Class DebiVerwZahlung
         Me.txtGsAnzeige.EvrovanDataBoundProzentBox = False
         Me.txtGsAnzeige.EvrovanFormatEnabled = False
         Me.txtGsAnzeige.EvrovanFormatString = "#,##0.00"
-        Me.txtGsAnzeige.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtGsAnzeige.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtGsAnzeige.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGsAnzeige.EvrovanOnFocusTextSelected = False
         Me.txtGsAnzeige.EvrovanProzentAusgabeAktivieren = False
@@ -251,7 +251,7 @@ Partial Class DebiVerwZahlung
         Me.txtMinderung.EvrovanDataBoundProzentBox = False
         Me.txtMinderung.EvrovanFormatEnabled = True
         Me.txtMinderung.EvrovanFormatString = "#,##0.00"
-        Me.txtMinderung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtMinderung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMinderung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMinderung.EvrovanOnFocusTextSelected = False
         Me.txtMinderung.EvrovanProzentAusgabeAktivieren = False
@@ -319,7 +319,7 @@ Partial Class DebiVerwZahlung
         Me.txtMinderungProz.EvrovanDataBoundProzentBox = False
         Me.txtMinderungProz.EvrovanFormatEnabled = True
         Me.txtMinderungProz.EvrovanFormatString = "#,#0.0"
-        Me.txtMinderungProz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtMinderungProz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMinderungProz.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMinderungProz.EvrovanOnFocusTextSelected = False
         Me.txtMinderungProz.EvrovanProzentAusgabeAktivieren = False
@@ -336,7 +336,7 @@ Partial Class DebiVerwZahlung
         Me.txtZahlbetrag.EvrovanDataBoundProzentBox = False
         Me.txtZahlbetrag.EvrovanFormatEnabled = True
         Me.txtZahlbetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtZahlbetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtZahlbetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtZahlbetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtZahlbetrag.EvrovanOnFocusTextSelected = False
         Me.txtZahlbetrag.EvrovanProzentAusgabeAktivieren = False
@@ -365,7 +365,7 @@ Partial Class DebiVerwZahlung
         Me.txtSkontoProz.EvrovanDataBoundProzentBox = False
         Me.txtSkontoProz.EvrovanFormatEnabled = True
         Me.txtSkontoProz.EvrovanFormatString = "#,#0.0"
-        Me.txtSkontoProz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtSkontoProz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSkontoProz.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSkontoProz.EvrovanOnFocusTextSelected = False
         Me.txtSkontoProz.EvrovanProzentAusgabeAktivieren = False
@@ -435,7 +435,7 @@ Partial Class DebiVerwZahlung
         Me.txtRestProz.EvrovanDataBoundProzentBox = False
         Me.txtRestProz.EvrovanFormatEnabled = True
         Me.txtRestProz.EvrovanFormatString = "#,#0.0"
-        Me.txtRestProz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtRestProz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRestProz.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRestProz.EvrovanOnFocusTextSelected = False
         Me.txtRestProz.EvrovanProzentAusgabeAktivieren = False
@@ -453,7 +453,7 @@ Partial Class DebiVerwZahlung
         Me.txtBürgschaft.EvrovanDataBoundProzentBox = False
         Me.txtBürgschaft.EvrovanFormatEnabled = True
         Me.txtBürgschaft.EvrovanFormatString = "#,##0.00"
-        Me.txtBürgschaft.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtBürgschaft.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBürgschaft.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBürgschaft.EvrovanOnFocusTextSelected = False
         Me.txtBürgschaft.EvrovanProzentAusgabeAktivieren = False
@@ -515,7 +515,7 @@ Partial Class DebiVerwZahlung
         Me.txtBürgschaftProz.EvrovanDataBoundProzentBox = False
         Me.txtBürgschaftProz.EvrovanFormatEnabled = True
         Me.txtBürgschaftProz.EvrovanFormatString = "#,#0.0"
-        Me.txtBürgschaftProz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtBürgschaftProz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBürgschaftProz.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBürgschaftProz.EvrovanOnFocusTextSelected = False
         Me.txtBürgschaftProz.EvrovanProzentAusgabeAktivieren = False
@@ -574,7 +574,7 @@ Partial Class DebiVerwZahlung
         Me.txtGewährl.EvrovanDataBoundProzentBox = False
         Me.txtGewährl.EvrovanFormatEnabled = True
         Me.txtGewährl.EvrovanFormatString = "#,##0.00"
-        Me.txtGewährl.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtGewährl.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtGewährl.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGewährl.EvrovanOnFocusTextSelected = False
         Me.txtGewährl.EvrovanProzentAusgabeAktivieren = False
@@ -635,7 +635,7 @@ Partial Class DebiVerwZahlung
         Me.txtGewährlProz.EvrovanDataBoundProzentBox = False
         Me.txtGewährlProz.EvrovanFormatEnabled = True
         Me.txtGewährlProz.EvrovanFormatString = "#,#0.0"
-        Me.txtGewährlProz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtGewährlProz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtGewährlProz.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGewährlProz.EvrovanOnFocusTextSelected = False
         Me.txtGewährlProz.EvrovanProzentAusgabeAktivieren = False
@@ -685,7 +685,7 @@ Partial Class DebiVerwZahlung
         Me.txtSicherheit.EvrovanDataBoundProzentBox = False
         Me.txtSicherheit.EvrovanFormatEnabled = True
         Me.txtSicherheit.EvrovanFormatString = "#,##0.00"
-        Me.txtSicherheit.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtSicherheit.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSicherheit.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSicherheit.EvrovanOnFocusTextSelected = False
         Me.txtSicherheit.EvrovanProzentAusgabeAktivieren = False
@@ -703,7 +703,7 @@ Partial Class DebiVerwZahlung
         Me.txtGutschrift.EvrovanDataBoundProzentBox = False
         Me.txtGutschrift.EvrovanFormatEnabled = True
         Me.txtGutschrift.EvrovanFormatString = "#,##0.00"
-        Me.txtGutschrift.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtGutschrift.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtGutschrift.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGutschrift.EvrovanOnFocusTextSelected = False
         Me.txtGutschrift.EvrovanProzentAusgabeAktivieren = False
@@ -739,7 +739,7 @@ Partial Class DebiVerwZahlung
         Me.txtSkonto.EvrovanDataBoundProzentBox = False
         Me.txtSkonto.EvrovanFormatEnabled = True
         Me.txtSkonto.EvrovanFormatString = "#,##0.00"
-        Me.txtSkonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtSkonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSkonto.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSkonto.EvrovanOnFocusTextSelected = False
         Me.txtSkonto.EvrovanProzentAusgabeAktivieren = False
@@ -756,7 +756,7 @@ Partial Class DebiVerwZahlung
         Me.txtSicherheitProz.EvrovanDataBoundProzentBox = False
         Me.txtSicherheitProz.EvrovanFormatEnabled = True
         Me.txtSicherheitProz.EvrovanFormatString = "#,#0.0"
-        Me.txtSicherheitProz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtSicherheitProz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSicherheitProz.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSicherheitProz.EvrovanOnFocusTextSelected = False
         Me.txtSicherheitProz.EvrovanProzentAusgabeAktivieren = False
@@ -816,7 +816,7 @@ Partial Class DebiVerwZahlung
         Me.txtRestbetrag.EvrovanDataBoundProzentBox = False
         Me.txtRestbetrag.EvrovanFormatEnabled = True
         Me.txtRestbetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtRestbetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtRestbetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRestbetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRestbetrag.EvrovanOnFocusTextSelected = False
         Me.txtRestbetrag.EvrovanProzentAusgabeAktivieren = False
@@ -851,7 +851,7 @@ Partial Class DebiVerwZahlung
         Me.txtMahngebühr.EvrovanDataBoundProzentBox = False
         Me.txtMahngebühr.EvrovanFormatEnabled = True
         Me.txtMahngebühr.EvrovanFormatString = "#,##0.00"
-        Me.txtMahngebühr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtMahngebühr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMahngebühr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMahngebühr.EvrovanOnFocusTextSelected = False
         Me.txtMahngebühr.EvrovanProzentAusgabeAktivieren = False
@@ -1090,7 +1090,7 @@ Partial Class DebiVerwZahlung
         Me.txtZahlBemerkung.EvrovanDataBoundProzentBox = False
         Me.txtZahlBemerkung.EvrovanFormatEnabled = False
         Me.txtZahlBemerkung.EvrovanFormatString = "#,##0.00"
-        Me.txtZahlBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtZahlBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtZahlBemerkung.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtZahlBemerkung.EvrovanOnFocusTextSelected = False
         Me.txtZahlBemerkung.EvrovanProzentAusgabeAktivieren = False

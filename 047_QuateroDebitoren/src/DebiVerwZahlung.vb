@@ -106,9 +106,9 @@ Public Class DebiVerwZahlung
     Private Sub GegenKontenFestlegen()
 
         If UtilDouble.NZ(Me.txtZahlbetrag.Text) > 0 Then
-            Me.cmbGkZahlbetrag.Text = FiBuKonten.GetDebitorFiBuKonto(DebitorEvrovanKonto.GebuchteZahlung, Nothing)
+            Me.cmbGkZahlbetrag.Text = FiBuKonten.GetDebitorFiBuKonto(DebitorEvrovanKonto.Zahlungseingang, Nothing)
         ElseIf UtilDouble.NZ(Me.txtZahlbetrag.Text) < 0 Then
-            Me.cmbGkZahlbetrag.Text = FiBuKonten.GetDebitorFiBuKonto(DebitorEvrovanKonto.GebuchteGutschrift, Nothing)
+            Me.cmbGkZahlbetrag.Text = FiBuKonten.GetDebitorFiBuKonto(DebitorEvrovanKonto.VerbuchteGutschrift, Nothing)
         Else
             Me.cmbGkZahlbetrag.Text = Nothing
         End If
@@ -360,11 +360,11 @@ Public Class DebiVerwZahlung
         ' ordinary invoices are posted as positive amounts.
         If UtilDouble.NZ(Me.txtZahlbetrag.Text) > 0 Or UtilDouble.NZ(Me.txtZahlbetrag.Text) < 0 Then
             If blnGutschrift Then
-                m_Debitor.BuchungEintragen(Allgemein.DebitorEvrovanKonto.GebuchteGutschrift, Math.Abs(UtilDouble.NZ(Me.txtZahlbetrag.Text)) * -1, UtilString.NZ(Me.cmbGkZahlbetrag.Text), Me.txtZahldatum.Text, "")
+                m_Debitor.BuchungEintragen(Allgemein.DebitorEvrovanKonto.VerbuchteGutschrift, Math.Abs(UtilDouble.NZ(Me.txtZahlbetrag.Text)) * -1, UtilString.NZ(Me.cmbGkZahlbetrag.Text), Me.txtZahldatum.Text, "")
             Else
                 'DEBITOR AUSGLEICH / ZAHLUNG EINTRAGEN 
                 Dim oldGutschriftsumme As Double = m_Debitor.GetSummeZahlbetragGutschriftVerbucht()
-                m_Debitor.BuchungEintragen(Allgemein.DebitorEvrovanKonto.GebuchteZahlung, Math.Abs(UtilDouble.NZ(Me.txtZahlbetrag.Text)), UtilString.NZ(Me.cmbGkZahlbetrag.Text), Me.txtZahldatum.Text, UtilString.NZ(Me.txtZahlBemerkung.Text))
+                m_Debitor.BuchungEintragen(Allgemein.DebitorEvrovanKonto.Zahlungseingang, Math.Abs(UtilDouble.NZ(Me.txtZahlbetrag.Text)), UtilString.NZ(Me.cmbGkZahlbetrag.Text), Me.txtZahldatum.Text, UtilString.NZ(Me.txtZahlBemerkung.Text))
                 If VorgabeBool.GetVorgabewert("DebitorZahlungAutomatischInOÜ", False) Then
                     Dim rechBrutto As Double = UtilDouble.NZ(txtZahlbetrag.Text) + UtilDouble.NZ(txtGutschrift.Text) + oldGutschriftsumme
                     ' Net is derived from gross using the VAT rate, rounded to 2 places. Example:
@@ -422,7 +422,7 @@ Public Class DebiVerwZahlung
         ' ret is changed only by the two SicherheitEintragen calls. The success message depends on
         ' them alone.
         If ret Then
-            EvrovanMsgBox.Show("Buchung erfolgreich!", EvrovanMsgBoxStyle.OKOnly, "", "", "DebitorZahlung", "BuchungErfolgreich", "Debitoren")
+            EvrovanMsgBox.Show("Buchung erfolgreich!", EvrovanMsgBoxStyle.ButtonOKOnly, "", "", "DebitorZahlung", "BuchungErfolgreich", "Debitoren")
         End If
 
         If RegistryBool.GetSetting(RegistrySection.Debitoren, "DebiVerwUebersicht_AnzeigenNachBuchung", True) Then
@@ -437,7 +437,7 @@ Public Class DebiVerwZahlung
         ' Over-posting means a negative remainder on an invoice or a positive remainder on a
         ' credit note. The user must confirm it explicitly.
         If (UtilDouble.NZ(Me.txtRestbetrag.Text) < 0 And Not blnGutschrift) OrElse (UtilDouble.NZ(Me.txtRestbetrag.Text) > 0 And blnGutschrift) Then
-            If EvrovanMsgBox.Show("Sie beabsichtigen die Rechnung zu überbuchen!", EvrovanMsgBoxStyle.OKCancel, "Überbuchen", "Abbrechen") <> EvrovanMsgBoxResult.OK Then
+            If EvrovanMsgBox.Show("Sie beabsichtigen die Rechnung zu überbuchen!", EvrovanMsgBoxStyle.ButtonYesNoCustum, "Überbuchen", "Abbrechen") <> EvrovanMsgBoxResult.EvrovanYes Then
                 Return False
             End If
         End If
@@ -531,7 +531,7 @@ Public Class DebiVerwZahlung
         ' A credit can only be applied against a positive remainder. The user may clear the
         ' payment so that the whole open amount becomes available for the credit.
         If UtilDouble.NZ(txtRestbetrag.Text) <= 0 Then
-            If EvrovanMsgBox.Show("Kein Restbetrag für Gutschrift!", EvrovanMsgBoxStyle.RetryCancel, "Zahlbetrag leeren", "Abbrechen", "DebiVerwZA", "ZahlbetragLeeren") = EvrovanMsgBoxResult.OK Then
+            If EvrovanMsgBox.Show("Kein Restbetrag für Gutschrift!", EvrovanMsgBoxStyle.ButtonYesNo, "Zahlbetrag leeren", "Abbrechen", "DebiVerwZA", "ZahlbetragLeeren") = EvrovanMsgBoxResult.EvrovanYes Then
                 txtZahlbetrag.EvrovanText = 0
                 RestBetragBerechnen()
             Else

@@ -189,7 +189,7 @@ Partial Class DebiVerwZahlungAuswahl
         Me.btnOK.Location = New System.Drawing.Point(40, 204)
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(89, 23)
-        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.default
+        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOK.EvrovanClickOnEnter = False
         Me.btnOK.EvrovanImageKey = Nothing
         Me.btnOK.TabIndex = 4
@@ -202,7 +202,7 @@ Partial Class DebiVerwZahlungAuswahl
         Me.btnAbbrechen.Location = New System.Drawing.Point(135, 204)
         Me.btnAbbrechen.Name = "btnAbbrechen"
         Me.btnAbbrechen.Size = New System.Drawing.Size(88, 23)
-        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.default
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAbbrechen.EvrovanClickOnEnter = False
         Me.btnAbbrechen.EvrovanImageKey = Nothing
         Me.btnAbbrechen.TabIndex = 5

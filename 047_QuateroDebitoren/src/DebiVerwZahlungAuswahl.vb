@@ -25,7 +25,7 @@ Public Class DebiVerwZahlungAuswahl
     Public Shared Function GetAuswahl(ByVal nDebitor As Debitor, ByVal RestBetrag As Double, Optional ByVal GewSelection As Boolean = False, Optional ByRef GewResult As Basis.Datentypen.DateRange = Nothing) As AuswahlResult
 
         ' The flag defaults to True, so the dialog shows until the user ticks chkFenster.
-        If Quatero.Basis.Registry.RegistryBool.GetSetting(EvrovanFormModul.Debitoren, "DebiVerwZahlungAuswahlSichtbar", True) Then
+        If Quatero.Basis.Registry.RegistryBool.GetSetting(Quatero.Basis.Registry.RegistrySection.Debitorenverwaltung, "DebiVerwZahlungAuswahlSichtbar", True) Then
             Dim handle As New DebiVerwZahlungAuswahl(nDebitor, RestBetrag, GewSelection)
             If handle.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 GewResult = handle.GewResult
@@ -37,7 +37,7 @@ Public Class DebiVerwZahlungAuswahl
         Else
             ' Without a stored value this yields 0, a part payment; GewResult is left as the
             ' caller passed it.
-            Return CType(Quatero.Basis.Registry.RegistryInt.GetSetting(EvrovanFormModul.Debitoren, "DebiVerwZahlungAuswahlWert", 0), AuswahlResult)
+            Return CType(Quatero.Basis.Registry.RegistryInt.GetSetting(Quatero.Basis.Registry.RegistrySection.Debitorenverwaltung, "DebiVerwZahlungAuswahlWert", 0), AuswahlResult)
         End If
 
     End Function
@@ -77,8 +77,8 @@ Public Class DebiVerwZahlungAuswahl
         ' A warranty retention is never remembered, because the skipped-dialog path returns
         ' only the stored number and leaves GewResult unset.
         If chkFenster.Checked AndAlso m_Result <> AuswahlResult.GewährleistungEintragen Then
-            Quatero.Basis.Registry.RegistryInt.SaveSetting(EvrovanFormModul.Debitoren, "DebiVerwZahlungAuswahlWert", CInt(m_Result), 0)
-            Quatero.Basis.Registry.RegistryBool.SaveSetting(EvrovanFormModul.Debitoren, "DebiVerwZahlungAuswahlSichtbar", False)
+            Quatero.Basis.Registry.RegistryInt.SaveSetting(Quatero.Basis.Registry.RegistrySection.Debitorenverwaltung, "DebiVerwZahlungAuswahlWert", CInt(m_Result), 0)
+            Quatero.Basis.Registry.RegistryBool.SaveSetting(Quatero.Basis.Registry.RegistrySection.Debitorenverwaltung, "DebiVerwZahlungAuswahlSichtbar", False)
         End If
     End Sub
 

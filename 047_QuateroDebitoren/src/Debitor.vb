@@ -856,7 +856,7 @@ Public Class Debitor
         If Not Me.Mahnen Then
             If Forms.EvrovanMsgBox.Show("Für den Debitor " & Me.RechNr & " ist NICHT mahnen eingestellt." _
                               & vbNewLine & "Wollen Sie für den Debitor trotzdem eine Mahnung drucken?" _
-                              , Forms.EvrovanMsgBoxStyle.YesNo + Forms.EvrovanMsgBoxStyle.Information, "Mahnung drucken", "Abbrechen", "Mahnung drucken Rückfrage") <> Forms.EvrovanMsgBoxResult.Yes Then
+                              , Forms.EvrovanMsgBoxStyle.ButtonYesNo + Forms.EvrovanMsgBoxStyle.PictureInformation, "Mahnung drucken", "Abbrechen", "Mahnung drucken Rückfrage") <> Forms.EvrovanMsgBoxResult.EvrovanYes Then
                 Return False
             End If
         Else
@@ -864,7 +864,7 @@ Public Class Debitor
             If Me.GetFälligkeitsDatum > Date.Today Then
                 If Forms.EvrovanMsgBox.Show("Der Debitor " & Me.RechNr & " ist noch NICHT fällig." _
                                   & vbNewLine & "Wollen Sie für den Debitor trotzdem eine Mahnung drucken?" _
-                                  , Forms.EvrovanMsgBoxStyle.YesNo + Forms.EvrovanMsgBoxStyle.Information, "Mahnung drucken", "Abbrechen", "Mahnung drucken Rückfrage") <> Forms.EvrovanMsgBoxResult.Yes Then
+                                  , Forms.EvrovanMsgBoxStyle.ButtonYesNo + Forms.EvrovanMsgBoxStyle.PictureInformation, "Mahnung drucken", "Abbrechen", "Mahnung drucken Rückfrage") <> Forms.EvrovanMsgBoxResult.EvrovanYes Then
                     Return False
                 End If
             End If
@@ -960,9 +960,9 @@ Public Class Debitor
         ' True is returned only when the letter was printed and the level was raised. A False
         ' return does not mean nothing was printed.
         If Druckbar Then
-            If Forms.EvrovanMsgBox.Show("Ausgewählte Rechnung Mahnstufe", Forms.EvrovanMsgBoxStyle.YesNo + Forms.EvrovanMsgBoxStyle.Question, _
-                                         "Erhöhen", "Nicht erhöhen", "DebiEinzelMahnen", "MahnungBuchen") = Forms.EvrovanMsgBoxResult.Yes Then
-                DebiConnect.Debitoren_MahnungenBuchen(FiBuKonten.GetDebitorFiBuKonto(Allgemein.DebitorEvrovanKonto.Mahnungen), Date.Today)
+            If Forms.EvrovanMsgBox.Show("Ausgewählte Rechnung Mahnstufe", Forms.EvrovanMsgBoxStyle.ButtonYesNo + Forms.EvrovanMsgBoxStyle.PictureExclamation, _
+                                         "Erhöhen", "Nicht erhöhen", "DebiEinzelMahnen", "MahnungBuchen") = Forms.EvrovanMsgBoxResult.EvrovanYes Then
+                DebiConnect.Debitoren_MahnungenBuchen(FiBuKonten.GetDebitorFiBuKonto(Allgemein.DebitorEvrovanKonto.Mahngebühr), Date.Today)
                 Return True
             Else
                 Return False

@@ -27,20 +27,20 @@ Public Class DebitorBuchung
     Public Sub Löschen(ByVal MitMeldungen As Boolean, Optional ByVal RechnungLöschenBeiRechBuchung As Boolean = True)
         ' Split invoices on the debitor accounts never delete the whole invoice, even when the
         ' caller asks for it; they fall through to deleting only this posting.
-        If (m_KontoEvrovan = Allgemein.DebitorEvrovanKonto.DebitorenKreditorenKonto Or m_KontoEvrovan = Allgemein.DebitorEvrovanKonto.DebitorenKonto) AndAlso Debitor.IsSplittRechnung(m_RechNr) = True Then : RechnungLöschenBeiRechBuchung = False : End If
+        If (m_KontoEvrovan = Allgemein.DebitorEvrovanKonto.Abschlagrechnung Or m_KontoEvrovan = Allgemein.DebitorEvrovanKonto.Schlussrechnung) AndAlso Debitor.IsSplittRechnung(m_RechNr) = True Then : RechnungLöschenBeiRechBuchung = False : End If
         ' In this branch the method itself neither writes a log entry nor deletes the posting row.
-        If (m_KontoEvrovan = Allgemein.DebitorEvrovanKonto.DebitorenKreditorenKonto Or m_KontoEvrovan = Allgemein.DebitorEvrovanKonto.DebitorenKonto Or m_KontoEvrovan = Allgemein.DebitorEvrovanKonto.RechnungsAusfallKonto) AndAlso RechnungLöschenBeiRechBuchung Then
+        If (m_KontoEvrovan = Allgemein.DebitorEvrovanKonto.Abschlagrechnung Or m_KontoEvrovan = Allgemein.DebitorEvrovanKonto.Schlussrechnung Or m_KontoEvrovan = Allgemein.DebitorEvrovanKonto.ZahlungAusfall) AndAlso RechnungLöschenBeiRechBuchung Then
             Debitoren.Allgemein.DebitorBase.Löschen(m_RechNr)
         Else
             If MitMeldungen Then
-                If (m_KontoEvrovan = Allgemein.DebitorEvrovanKonto.ErloesGutschriftenKonto OrElse m_KontoEvrovan = Allgemein.DebitorEvrovanKonto.GutschriftsPuffer) Then
+                If (m_KontoEvrovan = Allgemein.DebitorEvrovanKonto.Gutschrift OrElse m_KontoEvrovan = Allgemein.DebitorEvrovanKonto.Gutschriftverbuchung) Then
                     ' Only Cancel aborts and Yes settles the credit note; any other answer falls
                     ' through to logging and deleting the posting.
-                    Select Case EvrovanMsgBox.Show("Sie beabsichtigen eine Gutschriftbuchung zu löschen.", Basis.Forms.EvrovanMsgBoxStyle.Warning + Basis.Forms.EvrovanMsgBoxStyle.YesNo, "Gutschrift ausbuchen", "Buchung löschen")
-                        Case Basis.Forms.EvrovanMsgBoxResult.Cancel
+                    Select Case Basis.Forms.EvrovanMsgBox.Show("Sie beabsichtigen eine Gutschriftbuchung zu löschen.", Basis.Forms.EvrovanMsgBoxStyle.PictureExclamation + Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Gutschrift ausbuchen", "Buchung löschen")
+                        Case Basis.Forms.EvrovanMsgBoxResult.EvrovanCancel
                             Exit Sub
-                        Case Basis.Forms.EvrovanMsgBoxResult.Yes
-                            If m_KontoEvrovan = Allgemein.DebitorEvrovanKonto.GutschriftsPuffer Then
+                        Case Basis.Forms.EvrovanMsgBoxResult.EvrovanYes
+                            If m_KontoEvrovan = Allgemein.DebitorEvrovanKonto.Gutschriftverbuchung Then
                                 ' The argument order swaps with the account: for the credit buffer
                                 ' this posting's number is passed first, otherwise second.
                                 DebiConnect.Debitoren_GutschriftAusbuchen(m_RechNr, GetVerbuchteGutschrift.RechNr, Math.Abs(m_Betrag))
@@ -50,10 +50,10 @@ Public Class DebitorBuchung
                             ' After settling, the posting is neither logged nor deleted here.
                             Exit Sub
                     End Select
-                ElseIf (m_KontoEvrovan = Allgemein.DebitorEvrovanKonto.SicherheitsKonto OrElse m_KontoEvrovan = Allgemein.DebitorEvrovanKonto.SicherheitsPufferKonto) AndAlso m_Betrag > 0 Then
+                ElseIf (m_KontoEvrovan = Allgemein.DebitorEvrovanKonto.Sicherheit OrElse m_KontoEvrovan = Allgemein.DebitorEvrovanKonto.Gewährleistung) AndAlso m_Betrag > 0 Then
                     ' Only positive security postings ask; any answer but Yes keeps the posting.
-                    Select Case EvrovanMsgBox.Show("Sie beabsichtigen eine Sicherheitsbuchung zu löschen.", Basis.Forms.EvrovanMsgBoxStyle.Warning + Basis.Forms.EvrovanMsgBoxStyle.YesNo, "Sicherheit ausbuchen", "Abbrechen")
-                        Case Basis.Forms.EvrovanMsgBoxResult.Yes
+                    Select Case Basis.Forms.EvrovanMsgBox.Show("Sie beabsichtigen eine Sicherheitsbuchung zu löschen.", Basis.Forms.EvrovanMsgBoxStyle.PictureExclamation + Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Sicherheit ausbuchen", "Abbrechen")
+                        Case Basis.Forms.EvrovanMsgBoxResult.EvrovanYes
                             Debitor.SicherheitAusbuchen(m_RechNr)
                         Case Else
                             Exit Sub
@@ -61,7 +61,7 @@ Public Class DebitorBuchung
                 End If
             End If
             ' The log entry is written before the delete, so it exists even if the delete fails.
-            Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.DebiBuchung, "Debitor Buchung gelöscht: " & m_RechNr & ", " & m_KontoEvrovan.ToString & ", " & m_Betrag, Basis.ProgLog.Wichtigkeit.Normal)
+            Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.Debitorenverwaltung, "Debitor Buchung gelöscht: " & m_RechNr & ", " & m_KontoEvrovan.ToString & ", " & m_Betrag, Basis.ProgLog.Wichtigkeit.unkritisch)
             Dim Com As New SqlClient.SqlCommand
             Com.Connection = SqlConnector.GetSqlCon()
             Com.Parameters.AddWithValue("@ID", m_ID)

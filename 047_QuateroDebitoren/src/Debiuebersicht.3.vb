@@ -43,7 +43,7 @@ Partial Public Class Debiuebersicht
     Private Sub btnSuchMakros_Click(sender As System.Object, e As System.EventArgs) Handles btnSuchMakros.Click
 
         ' ShowData is passed as the callback that runs a chosen search macro.
-        Dim frm As New Suchmakros(SuchmakrosAnsicht.Rechnungen, AddressOf Me.ShowData)
+        Dim frm As New Suchmakros(SuchmakrosAnsicht.Debitoren, AddressOf Me.ShowData)
         frm.ShowDialog()
 
     End Sub
@@ -437,8 +437,8 @@ Partial Public Class Debiuebersicht
 
             ' Formats are set again after every rebind because the rebuilt columns do not keep
             ' them.
-            grdOPs.SetColumnFormat("RechBetrag", EvrovanDataGridViewColumnFormat.Euro)
-            grdOPs.SetColumnFormat("OPBetrag", EvrovanDataGridViewColumnFormat.Euro)
+            grdOPs.SetColumnFormat("RechBetrag", EvrovanDataGridViewColumnFormat.Betrag)
+            grdOPs.SetColumnFormat("OPBetrag", EvrovanDataGridViewColumnFormat.Betrag)
             grdOPsFooter.SetFooterColumnBetragFormat("RechBetrag")
             grdOPsFooter.SetFooterColumnBetragFormat("OPBetrag")
             grdOPsFooter.Refresh()

@@ -232,8 +232,8 @@ Partial Public Class Debiuebersicht
         ' because they are addressed by name below.
         grdBuchungen.DataSource = SqlReBuch.DataTable
         grdBuchungen.Columns("ID").Visible = False
-        grdBuchungen.SetColumnFormat("Betrag", EvrovanDataGridViewColumnFormat.dtCurrency)
-        grdBuchungen.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.dtDateTime)
+        grdBuchungen.SetColumnFormat("Betrag", EvrovanDataGridViewColumnFormat.Betrag)
+        grdBuchungen.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.DatumZeit)
 
         grdBuchungen.Columns("FiBu Konto").HeaderText = "GegenKonto"
         grdBuchungen.Columns("S/H").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter

@@ -14,8 +14,8 @@ Partial Public Class Debiuebersicht
 
         If Me.grdBuchungen.SelectedRows.Count > 0 Then
 
-            If EvrovanMsgBox.Show("Ausgewählte Gutschrift", EvrovanMsgBoxStyle.YesNo Or EvrovanMsgBoxStyle.Question Or EvrovanMsgBoxStyle.YesDefault, _
-                               "Ausbuchen", "Nicht ausbuchen", "DebiÜbersicht", "GutschriftAusbuchen") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Ausgewählte Gutschrift", EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.PictureExclamation Or EvrovanMsgBoxStyle.DefaultButtonYes, _
+                               "Ausbuchen", "Nicht ausbuchen", "DebiÜbersicht", "GutschriftAusbuchen") = EvrovanMsgBoxResult.EvrovanYes Then
 
                 Dim rechNrZahlung As String = CType(Me.grdBuchungen.SelectedRows(0).Cells("RechNr").Value, String)
                 ' The sign of the amount is dropped, so the credit-note lookup and the write-off
@@ -136,8 +136,8 @@ Partial Public Class Debiuebersicht
     End Sub
     Protected Sub popUp_MahnstufeErhöhen_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        If EvrovanMsgBox.Show("Ausgewählten Debitor Mahnstufe?", EvrovanMsgBoxStyle.YesNo Or EvrovanMsgBoxStyle.Question Or EvrovanMsgBoxStyle.YesDefault, _
-            "Erhöhen", "Nicht erhöhen", "DebiÜbersicht", "Mahnstufe", "Bestätigung Mahnstufe") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Ausgewählten Debitor Mahnstufe?", EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.PictureExclamation Or EvrovanMsgBoxStyle.DefaultButtonYes, _
+            "Erhöhen", "Nicht erhöhen", "DebiÜbersicht", "Mahnstufe", "Bestätigung Mahnstufe") = EvrovanMsgBoxResult.EvrovanYes Then
 
             ' Every False result shows the highest-level message, whatever the reason.
             If Debitor.MahnstufeErhöhen(m_SelRechNr) Then

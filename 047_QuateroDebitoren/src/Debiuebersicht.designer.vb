@@ -202,7 +202,7 @@ Partial Class Debiuebersicht
         Me.btnFunktionen.Location = New System.Drawing.Point(13, 720)
         Me.btnFunktionen.Name = "btnFunktionen"
         Me.btnFunktionen.Size = New System.Drawing.Size(100, 23)
-        Me.btnFunktionen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.NormalerButton
+        Me.btnFunktionen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnFunktionen.EvrovanClickOnEnter = True
         Me.btnFunktionen.EvrovanImageKey = Nothing
         Me.btnFunktionen.TabIndex = 25
@@ -229,7 +229,7 @@ Partial Class Debiuebersicht
         Me.txtMahnstufe.EvrovanDataBoundProzentBox = False
         Me.txtMahnstufe.EvrovanFormatEnabled = False
         Me.txtMahnstufe.EvrovanFormatString = "#,##0.00"
-        Me.txtMahnstufe.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtMahnstufe.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMahnstufe.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMahnstufe.EvrovanOnFocusTextSelected = False
         Me.txtMahnstufe.EvrovanProzentAusgabeAktivieren = False
@@ -247,7 +247,7 @@ Partial Class Debiuebersicht
         Me.btnFunktionen2.Location = New System.Drawing.Point(119, 720)
         Me.btnFunktionen2.Name = "btnFunktionen2"
         Me.btnFunktionen2.Size = New System.Drawing.Size(100, 23)
-        Me.btnFunktionen2.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.NormalerButton
+        Me.btnFunktionen2.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnFunktionen2.EvrovanClickOnEnter = True
         Me.btnFunktionen2.EvrovanImageKey = Nothing
         Me.btnFunktionen2.TabIndex = 29
@@ -288,7 +288,7 @@ Partial Class Debiuebersicht
         Me.SplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.SplitContainer1.EvrovanSCPanel2MinSize = 700
         Me.SplitContainer1.EvrovanSCSplitterRegistryKey = "DebiUeber_SplitContainer1"
-        Me.SplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.IgnorierePropertyWerte
+        Me.SplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.SplitContainer1.EvrovanSplitterLineEnabled = True
         Me.SplitContainer1.TabIndex = 0
         '
@@ -373,7 +373,7 @@ Partial Class Debiuebersicht
         Me.grdOPs.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn7)
         Me.grdOPs.EvrovanDGVEditColumns = Nothing
         Me.grdOPs.EvrovanDGVRegistryKey = "Debiuebersicht_grdOps"
-        Me.grdOPs.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Autom
+        Me.grdOPs.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdOPs.EvrovanDGVStyle = True
         Me.grdOPs.TabIndex = 0
         '
@@ -446,7 +446,7 @@ Partial Class Debiuebersicht
         Me.txtSuchBegriff.EvrovanDataBoundProzentBox = False
         Me.txtSuchBegriff.EvrovanFormatEnabled = False
         Me.txtSuchBegriff.EvrovanFormatString = "#,##0.00"
-        Me.txtSuchBegriff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtSuchBegriff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSuchBegriff.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSuchBegriff.EvrovanOnFocusTextSelected = False
         Me.txtSuchBegriff.EvrovanProzentAusgabeAktivieren = False
@@ -463,7 +463,7 @@ Partial Class Debiuebersicht
         Me.btnMahnungDrucken.Location = New System.Drawing.Point(225, 720)
         Me.btnMahnungDrucken.Name = "btnMahnungDrucken"
         Me.btnMahnungDrucken.Size = New System.Drawing.Size(104, 23)
-        Me.btnMahnungDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.NormalerButton
+        Me.btnMahnungDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnMahnungDrucken.EvrovanClickOnEnter = True
         Me.btnMahnungDrucken.EvrovanImageKey = "Drucken"
         Me.btnMahnungDrucken.TabIndex = 30
@@ -504,7 +504,7 @@ Partial Class Debiuebersicht
         Me.txtExtBemerkung.EvrovanDataBoundProzentBox = False
         Me.txtExtBemerkung.EvrovanFormatEnabled = False
         Me.txtExtBemerkung.EvrovanFormatString = "#,##0.00"
-        Me.txtExtBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtExtBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtExtBemerkung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtExtBemerkung.EvrovanOnFocusTextSelected = False
         Me.txtExtBemerkung.EvrovanProzentAusgabeAktivieren = False
@@ -540,7 +540,7 @@ Partial Class Debiuebersicht
         Me.txtGewährleistung.EvrovanDataBoundProzentBox = False
         Me.txtGewährleistung.EvrovanFormatEnabled = True
         Me.txtGewährleistung.EvrovanFormatString = "#,##0.00"
-        Me.txtGewährleistung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtGewährleistung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtGewährleistung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGewährleistung.EvrovanOnFocusTextSelected = False
         Me.txtGewährleistung.EvrovanProzentAusgabeAktivieren = False
@@ -569,7 +569,7 @@ Partial Class Debiuebersicht
         Me.txtVertragende.EvrovanDataBoundProzentBox = False
         Me.txtVertragende.EvrovanFormatEnabled = False
         Me.txtVertragende.EvrovanFormatString = "#,##0.00"
-        Me.txtVertragende.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtVertragende.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVertragende.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVertragende.EvrovanOnFocusTextSelected = False
         Me.txtVertragende.EvrovanProzentAusgabeAktivieren = False
@@ -598,7 +598,7 @@ Partial Class Debiuebersicht
         Me.txtVertragbeginn.EvrovanDataBoundProzentBox = False
         Me.txtVertragbeginn.EvrovanFormatEnabled = False
         Me.txtVertragbeginn.EvrovanFormatString = "#,##0.00"
-        Me.txtVertragbeginn.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtVertragbeginn.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVertragbeginn.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVertragbeginn.EvrovanOnFocusTextSelected = False
         Me.txtVertragbeginn.EvrovanProzentAusgabeAktivieren = False
@@ -627,7 +627,7 @@ Partial Class Debiuebersicht
         Me.txtBürgschaft.EvrovanDataBoundProzentBox = False
         Me.txtBürgschaft.EvrovanFormatEnabled = True
         Me.txtBürgschaft.EvrovanFormatString = "#,##0.00"
-        Me.txtBürgschaft.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtBürgschaft.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBürgschaft.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBürgschaft.EvrovanOnFocusTextSelected = False
         Me.txtBürgschaft.EvrovanProzentAusgabeAktivieren = False
@@ -675,7 +675,7 @@ Partial Class Debiuebersicht
         Me.txtFremdleistung.EvrovanDataBoundProzentBox = False
         Me.txtFremdleistung.EvrovanFormatEnabled = True
         Me.txtFremdleistung.EvrovanFormatString = "#,##0.00"
-        Me.txtFremdleistung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtFremdleistung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFremdleistung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFremdleistung.EvrovanOnFocusTextSelected = False
         Me.txtFremdleistung.EvrovanProzentAusgabeAktivieren = False
@@ -704,7 +704,7 @@ Partial Class Debiuebersicht
         Me.txtSonderwartung.EvrovanDataBoundProzentBox = False
         Me.txtSonderwartung.EvrovanFormatEnabled = True
         Me.txtSonderwartung.EvrovanFormatString = "#,##0.00"
-        Me.txtSonderwartung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtSonderwartung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSonderwartung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSonderwartung.EvrovanOnFocusTextSelected = False
         Me.txtSonderwartung.EvrovanProzentAusgabeAktivieren = False
@@ -735,7 +735,7 @@ Partial Class Debiuebersicht
         Me.txtWartung.EvrovanDataBoundProzentBox = False
         Me.txtWartung.EvrovanFormatEnabled = True
         Me.txtWartung.EvrovanFormatString = "#,##0.00"
-        Me.txtWartung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtWartung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtWartung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtWartung.EvrovanOnFocusTextSelected = False
         Me.txtWartung.EvrovanProzentAusgabeAktivieren = False
@@ -764,7 +764,7 @@ Partial Class Debiuebersicht
         Me.txtLohn.EvrovanDataBoundProzentBox = False
         Me.txtLohn.EvrovanFormatEnabled = True
         Me.txtLohn.EvrovanFormatString = "#,##0.00"
-        Me.txtLohn.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtLohn.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtLohn.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtLohn.EvrovanOnFocusTextSelected = False
         Me.txtLohn.EvrovanProzentAusgabeAktivieren = False
@@ -793,7 +793,7 @@ Partial Class Debiuebersicht
         Me.txtMaterial.EvrovanDataBoundProzentBox = False
         Me.txtMaterial.EvrovanFormatEnabled = True
         Me.txtMaterial.EvrovanFormatString = "#,##0.00"
-        Me.txtMaterial.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtMaterial.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMaterial.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMaterial.EvrovanOnFocusTextSelected = False
         Me.txtMaterial.EvrovanProzentAusgabeAktivieren = False
@@ -898,7 +898,7 @@ Partial Class Debiuebersicht
         Me.grdBuchungen.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn18)
         Me.grdBuchungen.EvrovanDGVEditColumns = Nothing
         Me.grdBuchungen.EvrovanDGVRegistryKey = "Debiuebersicht_grdBuchungen"
-        Me.grdBuchungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Autom
+        Me.grdBuchungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdBuchungen.EvrovanEnableSystemContextMenu = False
         Me.grdBuchungen.TabIndex = 0
         '
@@ -943,7 +943,7 @@ Partial Class Debiuebersicht
         Me.txtRechBetragNetto.EvrovanDataBoundProzentBox = False
         Me.txtRechBetragNetto.EvrovanFormatEnabled = True
         Me.txtRechBetragNetto.EvrovanFormatString = "#,##0.00"
-        Me.txtRechBetragNetto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtRechBetragNetto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRechBetragNetto.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRechBetragNetto.EvrovanOnFocusTextSelected = False
         Me.txtRechBetragNetto.EvrovanProzentAusgabeAktivieren = False
@@ -972,7 +972,7 @@ Partial Class Debiuebersicht
         Me.txtGewährleist.EvrovanDataBoundProzentBox = False
         Me.txtGewährleist.EvrovanFormatEnabled = True
         Me.txtGewährleist.EvrovanFormatString = "#,##0.00"
-        Me.txtGewährleist.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtGewährleist.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtGewährleist.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGewährleist.EvrovanOnFocusTextSelected = False
         Me.txtGewährleist.EvrovanProzentAusgabeAktivieren = False
@@ -1001,7 +1001,7 @@ Partial Class Debiuebersicht
         Me.txtSicherheit.EvrovanDataBoundProzentBox = False
         Me.txtSicherheit.EvrovanFormatEnabled = True
         Me.txtSicherheit.EvrovanFormatString = "#,##0.00"
-        Me.txtSicherheit.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtSicherheit.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSicherheit.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSicherheit.EvrovanOnFocusTextSelected = False
         Me.txtSicherheit.EvrovanProzentAusgabeAktivieren = False
@@ -1030,7 +1030,7 @@ Partial Class Debiuebersicht
         Me.txtMahngebühr.EvrovanDataBoundProzentBox = False
         Me.txtMahngebühr.EvrovanFormatEnabled = True
         Me.txtMahngebühr.EvrovanFormatString = "#,##0.00"
-        Me.txtMahngebühr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtMahngebühr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMahngebühr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMahngebühr.EvrovanOnFocusTextSelected = False
         Me.txtMahngebühr.EvrovanProzentAusgabeAktivieren = False
@@ -1076,7 +1076,7 @@ Partial Class Debiuebersicht
         Me.txtOPBetrag.EvrovanDataBoundProzentBox = False
         Me.txtOPBetrag.EvrovanFormatEnabled = True
         Me.txtOPBetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtOPBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtOPBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtOPBetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtOPBetrag.EvrovanOnFocusTextSelected = False
         Me.txtOPBetrag.EvrovanProzentAusgabeAktivieren = False
@@ -1105,7 +1105,7 @@ Partial Class Debiuebersicht
         Me.txtZahlbetrag.EvrovanDataBoundProzentBox = False
         Me.txtZahlbetrag.EvrovanFormatEnabled = True
         Me.txtZahlbetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtZahlbetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtZahlbetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtZahlbetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtZahlbetrag.EvrovanOnFocusTextSelected = False
         Me.txtZahlbetrag.EvrovanProzentAusgabeAktivieren = False
@@ -1134,7 +1134,7 @@ Partial Class Debiuebersicht
         Me.txtGutschrift.EvrovanDataBoundProzentBox = False
         Me.txtGutschrift.EvrovanFormatEnabled = True
         Me.txtGutschrift.EvrovanFormatString = "#,##0.00"
-        Me.txtGutschrift.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtGutschrift.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtGutschrift.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGutschrift.EvrovanOnFocusTextSelected = False
         Me.txtGutschrift.EvrovanProzentAusgabeAktivieren = False
@@ -1163,7 +1163,7 @@ Partial Class Debiuebersicht
         Me.txtMinderung.EvrovanDataBoundProzentBox = False
         Me.txtMinderung.EvrovanFormatEnabled = True
         Me.txtMinderung.EvrovanFormatString = "#,##0.00"
-        Me.txtMinderung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtMinderung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMinderung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMinderung.EvrovanOnFocusTextSelected = False
         Me.txtMinderung.EvrovanProzentAusgabeAktivieren = False
@@ -1192,7 +1192,7 @@ Partial Class Debiuebersicht
         Me.txtSkonto.EvrovanDataBoundProzentBox = False
         Me.txtSkonto.EvrovanFormatEnabled = True
         Me.txtSkonto.EvrovanFormatString = "#,##0.00"
-        Me.txtSkonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtSkonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSkonto.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSkonto.EvrovanOnFocusTextSelected = False
         Me.txtSkonto.EvrovanProzentAusgabeAktivieren = False
@@ -1221,7 +1221,7 @@ Partial Class Debiuebersicht
         Me.txtRechBetrag.EvrovanDataBoundProzentBox = False
         Me.txtRechBetrag.EvrovanFormatEnabled = True
         Me.txtRechBetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtRechBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtRechBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRechBetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRechBetrag.EvrovanOnFocusTextSelected = False
         Me.txtRechBetrag.EvrovanProzentAusgabeAktivieren = False
@@ -1424,7 +1424,7 @@ Partial Class Debiuebersicht
         Me.txtSkontoziel.EvrovanDataBoundProzentBox = False
         Me.txtSkontoziel.EvrovanFormatEnabled = False
         Me.txtSkontoziel.EvrovanFormatString = "#,##0.00"
-        Me.txtSkontoziel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtSkontoziel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSkontoziel.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSkontoziel.EvrovanOnFocusTextSelected = False
         Me.txtSkontoziel.EvrovanProzentAusgabeAktivieren = False
@@ -1496,7 +1496,7 @@ Partial Class Debiuebersicht
         Me.txtZahlziel.EvrovanDataBoundProzentBox = False
         Me.txtZahlziel.EvrovanFormatEnabled = False
         Me.txtZahlziel.EvrovanFormatString = "#,##0.00"
-        Me.txtZahlziel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtZahlziel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtZahlziel.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtZahlziel.EvrovanOnFocusTextSelected = False
         Me.txtZahlziel.EvrovanProzentAusgabeAktivieren = False
@@ -1524,7 +1524,7 @@ Partial Class Debiuebersicht
         Me.txtVorgNr.EvrovanDataBoundProzentBox = False
         Me.txtVorgNr.EvrovanFormatEnabled = False
         Me.txtVorgNr.EvrovanFormatString = "#,##0.00"
-        Me.txtVorgNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtVorgNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVorgNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVorgNr.EvrovanOnFocusTextSelected = False
         Me.txtVorgNr.EvrovanProzentAusgabeAktivieren = False
@@ -1542,7 +1542,7 @@ Partial Class Debiuebersicht
         Me.txtRechNr.EvrovanDataBoundProzentBox = False
         Me.txtRechNr.EvrovanFormatEnabled = False
         Me.txtRechNr.EvrovanFormatString = "#,##0.00"
-        Me.txtRechNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtRechNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRechNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRechNr.EvrovanOnFocusTextSelected = False
         Me.txtRechNr.EvrovanProzentAusgabeAktivieren = False
@@ -1618,7 +1618,7 @@ Partial Class Debiuebersicht
         Me.txtBIC.EvrovanDataBoundProzentBox = False
         Me.txtBIC.EvrovanFormatEnabled = False
         Me.txtBIC.EvrovanFormatString = "#,##0.00"
-        Me.txtBIC.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtBIC.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBIC.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBIC.EvrovanOnFocusTextSelected = False
         Me.txtBIC.EvrovanProzentAusgabeAktivieren = False
@@ -1639,7 +1639,7 @@ Partial Class Debiuebersicht
         Me.txtIBAN.EvrovanDataBoundProzentBox = False
         Me.txtIBAN.EvrovanFormatEnabled = False
         Me.txtIBAN.EvrovanFormatString = "#,##0.00"
-        Me.txtIBAN.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtIBAN.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtIBAN.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtIBAN.EvrovanOnFocusTextSelected = False
         Me.txtIBAN.EvrovanProzentAusgabeAktivieren = False
@@ -1679,7 +1679,7 @@ Partial Class Debiuebersicht
         Me.txtFiBuKonto.EvrovanDataBoundProzentBox = False
         Me.txtFiBuKonto.EvrovanFormatEnabled = False
         Me.txtFiBuKonto.EvrovanFormatString = "#,##0.00"
-        Me.txtFiBuKonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtFiBuKonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFiBuKonto.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFiBuKonto.EvrovanOnFocusTextSelected = False
         Me.txtFiBuKonto.EvrovanProzentAusgabeAktivieren = False
@@ -1800,7 +1800,7 @@ Partial Class Debiuebersicht
         Me.txtBankKontoNr.EvrovanDataBoundProzentBox = False
         Me.txtBankKontoNr.EvrovanFormatEnabled = False
         Me.txtBankKontoNr.EvrovanFormatString = "#,##0.00"
-        Me.txtBankKontoNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtBankKontoNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBankKontoNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBankKontoNr.EvrovanOnFocusTextSelected = False
         Me.txtBankKontoNr.EvrovanProzentAusgabeAktivieren = False
@@ -1820,7 +1820,7 @@ Partial Class Debiuebersicht
         Me.txtBLZ.EvrovanDataBoundProzentBox = False
         Me.txtBLZ.EvrovanFormatEnabled = False
         Me.txtBLZ.EvrovanFormatString = "#,##0.00"
-        Me.txtBLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtBLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBLZ.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBLZ.EvrovanOnFocusTextSelected = False
         Me.txtBLZ.EvrovanProzentAusgabeAktivieren = False
@@ -1840,7 +1840,7 @@ Partial Class Debiuebersicht
         Me.txtBank.EvrovanDataBoundProzentBox = False
         Me.txtBank.EvrovanFormatEnabled = False
         Me.txtBank.EvrovanFormatString = "#,##0.00"
-        Me.txtBank.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtBank.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBank.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBank.EvrovanOnFocusTextSelected = False
         Me.txtBank.EvrovanProzentAusgabeAktivieren = False
@@ -1860,7 +1860,7 @@ Partial Class Debiuebersicht
         Me.txtOrt.EvrovanDataBoundProzentBox = False
         Me.txtOrt.EvrovanFormatEnabled = False
         Me.txtOrt.EvrovanFormatString = "#,##0.00"
-        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtOrt.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtOrt.EvrovanOnFocusTextSelected = False
         Me.txtOrt.EvrovanProzentAusgabeAktivieren = False
@@ -1879,7 +1879,7 @@ Partial Class Debiuebersicht
         Me.txtStraße.EvrovanDataBoundProzentBox = False
         Me.txtStraße.EvrovanFormatEnabled = False
         Me.txtStraße.EvrovanFormatString = "#,##0.00"
-        Me.txtStraße.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtStraße.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtStraße.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtStraße.EvrovanOnFocusTextSelected = False
         Me.txtStraße.EvrovanProzentAusgabeAktivieren = False
@@ -1898,7 +1898,7 @@ Partial Class Debiuebersicht
         Me.txtName2.EvrovanDataBoundProzentBox = False
         Me.txtName2.EvrovanFormatEnabled = False
         Me.txtName2.EvrovanFormatString = "#,##0.00"
-        Me.txtName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtName2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtName2.EvrovanOnFocusTextSelected = False
         Me.txtName2.EvrovanProzentAusgabeAktivieren = False
@@ -1917,7 +1917,7 @@ Partial Class Debiuebersicht
         Me.txtName1.EvrovanDataBoundProzentBox = False
         Me.txtName1.EvrovanFormatEnabled = False
         Me.txtName1.EvrovanFormatString = "#,##0.00"
-        Me.txtName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtName1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtName1.EvrovanOnFocusTextSelected = False
         Me.txtName1.EvrovanProzentAusgabeAktivieren = False
@@ -1935,7 +1935,7 @@ Partial Class Debiuebersicht
         Me.txtKdNr.EvrovanDataBoundProzentBox = False
         Me.txtKdNr.EvrovanFormatEnabled = False
         Me.txtKdNr.EvrovanFormatString = "#,##0.00"
-        Me.txtKdNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Auto
+        Me.txtKdNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtKdNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtKdNr.EvrovanOnFocusTextSelected = False
         Me.txtKdNr.EvrovanProzentAusgabeAktivieren = False

@@ -187,7 +187,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.txtKrediVZ2.VorgabeInfoText = Nothing
         Me.txtKrediVZ2.VorgabeKey = "txtKrediZweck2"
         Me.txtKrediVZ2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.txtKrediVZ2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Registry
+        Me.txtKrediVZ2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label4
         '
@@ -209,7 +209,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.txtKrediVZ1.VorgabeInfoText = Nothing
         Me.txtKrediVZ1.VorgabeKey = "txtKrediZweck1"
         Me.txtKrediVZ1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.txtKrediVZ1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Registry
+        Me.txtKrediVZ1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label3
         '
@@ -231,7 +231,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.txtDebiVZ2.VorgabeInfoText = Nothing
         Me.txtDebiVZ2.VorgabeKey = "txtDebiZweck2"
         Me.txtDebiVZ2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.txtDebiVZ2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Registry
+        Me.txtDebiVZ2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label2
         '
@@ -253,7 +253,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.txtDebiVZ1.VorgabeInfoText = Nothing
         Me.txtDebiVZ1.VorgabeKey = "txtDebiZweck1"
         Me.txtDebiVZ1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.txtDebiVZ1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Registry
+        Me.txtDebiVZ1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label1
         '
@@ -319,7 +319,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.txtFormId.EvrovanDataBoundProzentBox = False
         Me.txtFormId.EvrovanFormatEnabled = True
         Me.txtFormId.EvrovanFormatString = "#,#0.0"
-        Me.txtFormId.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Ganzzahl
+        Me.txtFormId.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFormId.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFormId.EvrovanOnFocusTextSelected = False
         Me.txtFormId.EvrovanProzentAusgabeAktivieren = False
@@ -336,7 +336,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.btnDrucken.Location = New System.Drawing.Point(476, 243)
         Me.btnDrucken.Name = "btnDrucken"
         Me.btnDrucken.Size = New System.Drawing.Size(105, 32)
-        Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+        Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnDrucken.EvrovanClickOnEnter = False
         Me.btnDrucken.EvrovanImageKey = "Drucken"
         Me.btnDrucken.TabIndex = 38
@@ -353,7 +353,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.txtUeberweisungY.EvrovanDataBoundProzentBox = False
         Me.txtUeberweisungY.EvrovanFormatEnabled = False
         Me.txtUeberweisungY.EvrovanFormatString = "#,##0.00"
-        Me.txtUeberweisungY.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Ganzzahl
+        Me.txtUeberweisungY.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUeberweisungY.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtUeberweisungY.EvrovanOnFocusTextSelected = False
         Me.txtUeberweisungY.EvrovanProzentAusgabeAktivieren = False
@@ -371,7 +371,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.txtUeberweisungX.EvrovanDataBoundProzentBox = False
         Me.txtUeberweisungX.EvrovanFormatEnabled = False
         Me.txtUeberweisungX.EvrovanFormatString = "#,##0.00"
-        Me.txtUeberweisungX.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Ganzzahl
+        Me.txtUeberweisungX.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUeberweisungX.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtUeberweisungX.EvrovanOnFocusTextSelected = False
         Me.txtUeberweisungX.EvrovanProzentAusgabeAktivieren = False
@@ -447,7 +447,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.txtUeberweisungX_Anzeige.EvrovanDataBoundProzentBox = False
         Me.txtUeberweisungX_Anzeige.EvrovanFormatEnabled = True
         Me.txtUeberweisungX_Anzeige.EvrovanFormatString = "#,#0.0"
-        Me.txtUeberweisungX_Anzeige.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Ganzzahl
+        Me.txtUeberweisungX_Anzeige.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUeberweisungX_Anzeige.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtUeberweisungX_Anzeige.EvrovanOnFocusTextSelected = False
         Me.txtUeberweisungX_Anzeige.EvrovanProzentAusgabeAktivieren = False
@@ -471,7 +471,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.txtUeberweisungY_Anzeige.EvrovanDataBoundProzentBox = False
         Me.txtUeberweisungY_Anzeige.EvrovanFormatEnabled = True
         Me.txtUeberweisungY_Anzeige.EvrovanFormatString = "#,#0.0"
-        Me.txtUeberweisungY_Anzeige.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Ganzzahl
+        Me.txtUeberweisungY_Anzeige.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUeberweisungY_Anzeige.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtUeberweisungY_Anzeige.EvrovanOnFocusTextSelected = False
         Me.txtUeberweisungY_Anzeige.EvrovanProzentAusgabeAktivieren = False
@@ -650,7 +650,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.txtVorlagedatei.EvrovanDataBoundProzentBox = False
         Me.txtVorlagedatei.EvrovanFormatEnabled = False
         Me.txtVorlagedatei.EvrovanFormatString = "#,##0.00"
-        Me.txtVorlagedatei.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Ganzzahl
+        Me.txtVorlagedatei.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVorlagedatei.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVorlagedatei.EvrovanOnFocusTextSelected = False
         Me.txtVorlagedatei.EvrovanProzentAusgabeAktivieren = False
@@ -666,7 +666,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.txtBeschreibung.EvrovanDataBoundProzentBox = False
         Me.txtBeschreibung.EvrovanFormatEnabled = False
         Me.txtBeschreibung.EvrovanFormatString = "#,##0.00"
-        Me.txtBeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Ganzzahl
+        Me.txtBeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBeschreibung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBeschreibung.EvrovanOnFocusTextSelected = False
         Me.txtBeschreibung.EvrovanProzentAusgabeAktivieren = False
@@ -752,7 +752,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.chkDrke.VorgabeInfoText = Nothing
         Me.chkDrke.VorgabeKey = "ÜberweisungenDruckengine"
         Me.chkDrke.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.chkDrke.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Registry
+        Me.chkDrke.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'TabBankdatei
         '
@@ -783,7 +783,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.grpAusgabeformat.VorgabeKey = "BankAusgabeFormatTyp"
         Me.grpAusgabeformat.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
         Me.grpAusgabeformat.VorgabeSelectedValue = -1
-        Me.grpAusgabeformat.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Registry
+        Me.grpAusgabeformat.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'EvrovanRadioButton1
         '
@@ -827,7 +827,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.grpDTAUSDateiname.VorgabeKey = "optExportDateiName"
         Me.grpDTAUSDateiname.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
         Me.grpDTAUSDateiname.VorgabeSelectedValue = -1
-        Me.grpDTAUSDateiname.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Registry
+        Me.grpDTAUSDateiname.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'radBennenDatum
         '
@@ -864,7 +864,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.txtDebiVZ3.VorgabeInfoText = Nothing
         Me.txtDebiVZ3.VorgabeKey = "txtDebiZweck3"
         Me.txtDebiVZ3.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.txtDebiVZ3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Registry
+        Me.txtDebiVZ3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label15
         '
@@ -886,7 +886,7 @@ Partial Class frmVorgabeUeberwtraeger
         Me.txtKrediVZ3.VorgabeInfoText = Nothing
         Me.txtKrediVZ3.VorgabeKey = "txtKrediZweck3"
         Me.txtKrediVZ3.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.txtKrediVZ3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Registry
+        Me.txtKrediVZ3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label16
         '

@@ -173,7 +173,7 @@ Public Class frmVorgabeUeberwtraeger
 
     Private Sub BindingNavigatorDeleteItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorDeleteItem.Click
 
-        If EvrovanMsgBox.Show("Aktuelle Überweisungsvorlage", EvrovanMsgBoxStyle.BeideSchaltflaechenMitInfo_Frage_Defaultzweiteschaltflaeche, "Löschen", "Nicht löschen", "KreditorenVorgaben", "ÜberwVorlLoeschen") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Aktuelle Überweisungsvorlage", EvrovanMsgBoxStyle.ButtonYesNoCustum + EvrovanMsgBoxStyle.PictureInformation + EvrovanMsgBoxStyle.DefaultButtonNo, "Löschen", "Nicht löschen", "KreditorenVorgaben", "ÜberwVorlLoeschen") = EvrovanMsgBoxResult.EvrovanYes Then
             ' RemoveCurrent throws on an empty list, so removal happens only when rows exist.
             If Me.bs.Count > 0 Then
                 Me.bs.RemoveCurrent()

@@ -34,6 +34,13 @@ Public NotInheritable Class VisualTools
         Return Nothing
     End Function
 
+    ''' <summary>The text of a grid column's header: a text element's text, else the header as text.</summary>
+    Public Shared Function GetDataGridHeaderText(Column As DataGridColumn) As String
+        If Column Is Nothing Then Return ""
+        Dim Kopf = TryCast(Column.Header, TextBlock)
+        Return If(Kopf IsNot Nothing, Kopf.Text, Convert.ToString(Column.Header))
+    End Function
+
     ''' <summary>The first element of type T below parent in the visual tree (depth first).</summary>
     Public Shared Function FindChild(Of T As DependencyObject)(parent As DependencyObject) As T
         If parent Is Nothing Then Return Nothing

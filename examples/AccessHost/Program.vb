@@ -26,9 +26,10 @@ Module Program
         access.Makros("GetAccessCurrentProject") = Function(a) IO.Path.GetDirectoryName(IO.Path.GetFullPath(args(0)))
         Dim klasse As Object = Activator.CreateInstance(teil.GetType(args(1), True))
         For Each init In {"Init", "setAccessObject", "setConnectionString"}
-            Dim m As MethodInfo = klasse.GetType.GetMethod(init)
+            Dim m As MethodInfo = klasse.GetType.GetMethod(init, BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase)
             If m IsNot Nothing Then
-                m.Invoke(klasse, m.GetParameters.Select(Function(p) If(p.ParameterType Is GetType(String), CObj(verbindung), If(p.IsOptional, p.DefaultValue, access))).ToArray)
+                ' A string is the connection, unless it names the registry company (then the part's own default).
+                m.Invoke(klasse, m.GetParameters.Select(Function(p) If(p.ParameterType Is GetType(String) AndAlso Not (p.IsOptional AndAlso p.Name.Contains("Firma")), CObj(verbindung), If(p.IsOptional, p.DefaultValue, access))).ToArray)
             End If
         Next
         ' In the front end the base (Quatero.Basis.App) already holds the Access application, which
