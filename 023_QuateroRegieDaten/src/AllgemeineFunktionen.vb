@@ -100,7 +100,7 @@ Public Class AllgemeineFunktionen
 
         ' A customer without a VK factor is reported and rejected.
         If UtilDouble.NumLeer(RegieAuftrag.SqlConnector.DLookUp("VKKalkulationsFaktor", "Adressen", "Nummer=" & AdrNummer & " AND Gruppe=" & AdrGruppe)) = True Then
-            EvrovanMsgBox.Show("Für den Kunden: " & UtilString.NZ(RegieAuftrag.SqlConnector.DLookUp("Name1", "Adressen", "Nummer=" & AdrNummer & " AND Gruppe=" & AdrGruppe), "") & " wurde noch keine individuelle Kalkulation hinterlegt", EvrovanMsgBoxStyle.ExclamationExit)
+            EvrovanMsgBox.Show("Für den Kunden: " & UtilString.NZ(RegieAuftrag.SqlConnector.DLookUp("Name1", "Adressen", "Nummer=" & AdrNummer & " AND Gruppe=" & AdrGruppe), "") & " wurde noch keine individuelle Kalkulation hinterlegt", EvrovanMsgBoxStyle.PictureExclamation)
             Return False
         End If
         Return True
@@ -219,10 +219,10 @@ Fehler:
 
 #Region "Allgemeine Log"
 
-    Public Shared Sub LogSchreiben(ByVal Eintrag As String, Optional ByVal Wichtigkeit As Quatero.Basis.ProgLog.Wichtigkeit = ProgLog.Wichtigkeit.Mittel)
+    Public Shared Sub LogSchreiben(ByVal Eintrag As String, Optional ByVal Wichtigkeit As Quatero.Basis.ProgLog.Wichtigkeit = ProgLog.Wichtigkeit.kritisch)
         ' Logs only when verbose logging for this module is enabled.
         If VorgabenVerwalten.globalVorgaben.Regie_AusführlichesLog Then
-            ProgLog.Anlegen(ProgLog.EvrovanModul.ssModul_Regie, Eintrag, Wichtigkeit)
+            ProgLog.Anlegen(ProgLog.EvrovanModul.Kleinteile, Eintrag, Wichtigkeit)
         End If
     End Sub
 #End Region
@@ -355,7 +355,7 @@ Fehler:
             If AcrobatReaderVorhanden() = False Then
                 Dim result As EvrovanMsgBoxResult
 
-                result = EvrovanMsgBox.Show("Adobe Reader wurde nicht gefunden. Möchten Sie diesen jetzt installieren", EvrovanMsgBoxStyle.YesNo, "installieren", "ohne Ausdruck weiter", "AcrobateReader", "Install", "Kein Adobe Reader gefunden")
+                result = EvrovanMsgBox.Show("Adobe Reader wurde nicht gefunden. Möchten Sie diesen jetzt installieren", EvrovanMsgBoxStyle.ButtonYesNo, "installieren", "ohne Ausdruck weiter", "AcrobateReader", "Install", "Kein Adobe Reader gefunden")
                 If result <> 0 Then
                     Process.Start("http://get.adobe.com/de/reader/")
                 Else
@@ -492,8 +492,8 @@ Fehler:
             ' server path is returned unchecked.
             If Art = VerzeichnisSicht.VomClient Then
                 If Not System.IO.Directory.Exists(dir) Then
-                    Dim msgbresult As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Das Verzeichnis:" & dir & " konnte nicht gefunden werden.", EvrovanMsgBoxStyle.YesNoQuestion, "Verzeichnis anlegen", "nicht anlegen", "Verzeichnis nicht da")
-                    If msgbresult = EvrovanMsgBoxResult.Yes Then My.Computer.FileSystem.CreateDirectory(dir)
+                    Dim msgbresult As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Das Verzeichnis:" & dir & " konnte nicht gefunden werden.", EvrovanMsgBoxStyle.ButtonYesNo, "Verzeichnis anlegen", "nicht anlegen", "Verzeichnis nicht da")
+                    If msgbresult = EvrovanMsgBoxResult.EvrovanYes Then My.Computer.FileSystem.CreateDirectory(dir)
                 End If
             End If
             Return dir

@@ -164,11 +164,11 @@ Partial Public Class EvrovanWarenKorb
                     m_FehlerTxt = UtilString.NZ(cmd.Parameters("@FehlerTxt").Value)
 
                     If m_rc = 0 Then
-                        ProgLog.Anlegen(ProgLog.EvrovanModul.Regie, "Auftragsliste abgerufen", ProgLog.Wichtigkeit.Info)
+                        ProgLog.Anlegen(ProgLog.EvrovanModul.Kleinteile, "Auftragsliste abgerufen", ProgLog.Wichtigkeit.unkritisch)
                     Else
                         ' A failure reported by the procedure returns Nothing, just as an
                         ' exception does. Only rc tells the two cases apart.
-                        Show(m_FehlerTxt, EvrovanMsgBoxStyle.Fehler, "Auftragsliste - Fehler bei der Verbindung")
+                        Show(m_FehlerTxt, EvrovanMsgBoxStyle.PictureCritical, "Auftragsliste - Fehler bei der Verbindung")
                         dtListe = Nothing
                     End If
                 End If
@@ -201,7 +201,7 @@ Partial Public Class EvrovanWarenKorb
             If Not FürHistorie Then
                 ' Device numbers below 2, including 0 and a null that becomes 0, are rejected.
                 If UtilInt.NZ(r("FuerMitarbeiterNr")) < 2 Then
-                    Show("WEBSERVICE: Es wurde keine gültige Gereätenummer: " + CStr(UtilInt.NZ(r("FuerMitarbeiterNr"))) + " übermittelt, Vorgang: " + UtilString.NZ(r("VorgangsNr")) + " kann nicht angezeigt werden", EvrovanMsgBoxStyle.OkOnly)
+                    Show("WEBSERVICE: Es wurde keine gültige Gereätenummer: " + CStr(UtilInt.NZ(r("FuerMitarbeiterNr"))) + " übermittelt, Vorgang: " + UtilString.NZ(r("VorgangsNr")) + " kann nicht angezeigt werden", EvrovanMsgBoxStyle.ButtonOKOnly)
                     Return False
                 End If
 
@@ -213,7 +213,7 @@ Partial Public Class EvrovanWarenKorb
 
                 If (m_MitarbeiterNummer = 0) Then
 
-                    Show("WEBSERVICE: Ungültige Monteurnummer:" + CStr(m_MitarbeiterNummer) + " bei Gereätenummer: " + CStr(UtilInt.NZ(r("FuerMitarbeiterNr"))) + ". Bitte laden Sie zuerst die Gerätekonfiguration", EvrovanMsgBoxStyle.OkOnly)
+                    Show("WEBSERVICE: Ungültige Monteurnummer:" + CStr(m_MitarbeiterNummer) + " bei Gereätenummer: " + CStr(UtilInt.NZ(r("FuerMitarbeiterNr"))) + ". Bitte laden Sie zuerst die Gerätekonfiguration", EvrovanMsgBoxStyle.ButtonOKOnly)
                     Return True
                 End If
 

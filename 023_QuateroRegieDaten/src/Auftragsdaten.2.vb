@@ -66,7 +66,7 @@ Partial Public Class EvrovanWarenKorb
                 ' Only AP and LP get an ArtikelArt. For any other code the Specified flag is
                 ' False, so the serializer leaves ArtikelArt out.
                 If UtilString.NZ(clsRegieDaten.Positionen.Kennziffer) = "AP" Then ' Arbeitspositionen werden unverändert übernommen
-                    Warenkorbposition.ArtikelArt = WarenkorbXML.ArtikelArtTyp.Arbeitspositionen
+                    Warenkorbposition.ArtikelArt = WarenkorbXML.ArtikelArtTyp.Lohn
                     Warenkorbposition.ArtikelArtSpecified = True
                 ElseIf UtilString.NZ(clsRegieDaten.Positionen.Kennziffer) = "LP" Then ' Leistungsposition Kennung wird gesetzt
                     Warenkorbposition.ArtikelArt = WarenkorbXML.ArtikelArtTyp.Angebotsposition
@@ -185,12 +185,12 @@ Partial Public Class EvrovanWarenKorb
                 MonteurInFeldSuchen(MarNr)
                 If warenKorbZeit.DauerSpecified = True Then
                     Select Case warenKorbZeit.ZeitTyp
-                        Case WarenkorbXML.ArbeitszeitTyp.Arbeitszeit
+                        Case WarenkorbXML.ArbeitszeitTyp.Arbeit
                             ' Only the hour and minute of Dauer count, so 01:45 adds 105 minutes.
                             ArbeitszeitMonteure(AktMonteuerArbeit, 1) += (UtilInt.NZ(warenKorbZeit.Dauer.Hour * 60) + UtilInt.NZ(warenKorbZeit.Dauer.Minute))
                             clsStunden.Bemerkung = "Arbeitszeit"
 
-                        Case WarenkorbXML.ArbeitszeitTyp.Anfahrtszeit
+                        Case WarenkorbXML.ArbeitszeitTyp.Anfahrt
                             AnfahrtMonteure(AktMonteuerAnfahrt, 1) += (UtilInt.NZ(warenKorbZeit.Dauer.Hour * 60) + UtilInt.NZ(warenKorbZeit.Dauer.Minute))
                             clsStunden.Bemerkung = "Anfahrtszeit"
 
@@ -204,10 +204,10 @@ Partial Public Class EvrovanWarenKorb
                     ' subtracted.
                     If warenKorbZeit.AnfangSpecified And warenKorbZeit.EndeSpecified Then
                         Select Case warenKorbZeit.ZeitTyp
-                            Case WarenkorbXML.ArbeitszeitTyp.Arbeitszeit
+                            Case WarenkorbXML.ArbeitszeitTyp.Arbeit
                                 clsStunden.Bemerkung = "Arbeitszeit"
                                 ArbeitszeitMonteure(AktMonteuerArbeit, 1) += UtilInt.NZ(DateDiff(DateInterval.Minute, warenKorbZeit.Anfang, warenKorbZeit.Ende))
-                            Case WarenkorbXML.ArbeitszeitTyp.Anfahrtszeit
+                            Case WarenkorbXML.ArbeitszeitTyp.Anfahrt
                                 AnfahrtMonteure(AktMonteuerAnfahrt, 1) += UtilInt.NZ(DateDiff(DateInterval.Minute, warenKorbZeit.Anfang, warenKorbZeit.Ende))
                                 clsStunden.Bemerkung = "Anfahrtszeit"
                             Case WarenkorbXML.ArbeitszeitTyp.Pause

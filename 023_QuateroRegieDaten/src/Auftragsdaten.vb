@@ -502,7 +502,7 @@ Public Class Auftragsdaten
                 frmLoeschen.ShowDialog()
                 ' Only the Yes result deletes anything. Any other way of closing the dialog
                 ' leaves the order untouched.
-                If frmLoeschen.Result = Quatero.Basis.Forms.EvrovanMsgBoxResult.Yes Then
+                If frmLoeschen.Result = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
                     LöschenStart()
                 End If
             End If

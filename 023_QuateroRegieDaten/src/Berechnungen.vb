@@ -63,15 +63,15 @@ Public Class Berechnungen
                     InMinutenWandeln = UtilDouble.NZ(Wert, 0) * 60
                 Case ZeitArten.ArbeitsEinheiten
                     InMinutenWandeln = 0
-                    EvrovanMsgBox.Show("Der Status Arbeitseinheiten ist noch nicht definiert", EvrovanMsgBoxStyle.OkOnly)
+                    EvrovanMsgBox.Show("Der Status Arbeitseinheiten ist noch nicht definiert", EvrovanMsgBoxStyle.ButtonOKOnly)
                 Case Else
 
-                    EvrovanMsgBox.Show("InMinutenWandeln: Status nicht definiert", EvrovanMsgBoxStyle.OkOnly)
+                    EvrovanMsgBox.Show("InMinutenWandeln: Status nicht definiert", EvrovanMsgBoxStyle.ButtonOKOnly)
                     InMinutenWandeln = 0
             End Select
 
         Catch ex As Exception
-            EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.ButtonOKOnly)
             Return 0
         End Try
 
@@ -89,14 +89,14 @@ Public Class Berechnungen
                     InStundenWandeln = UtilDouble.SetNachkomma((UtilDouble.NZ(Wert, 0) / 60), 2)
                 Case ZeitArten.ArbeitsEinheiten
                     InStundenWandeln = 0
-                    EvrovanMsgBox.Show("Der Status Arbeitseinheiten ist noch nicht definiert", EvrovanMsgBoxStyle.OkOnly)
+                    EvrovanMsgBox.Show("Der Status Arbeitseinheiten ist noch nicht definiert", EvrovanMsgBoxStyle.ButtonOKOnly)
                 Case Else
-                    EvrovanMsgBox.Show("InStundenWandeln: Status nicht definiert", EvrovanMsgBoxStyle.OkOnly)
+                    EvrovanMsgBox.Show("InStundenWandeln: Status nicht definiert", EvrovanMsgBoxStyle.ButtonOKOnly)
                     InStundenWandeln = 0
             End Select
 
         Catch ex As Exception
-            EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.ButtonOKOnly)
             Return 0
         End Try
 
@@ -264,7 +264,7 @@ Public Class Berechnungen
 
         ' Without an appointment number the method shows a message and returns 0.
         If UtilString.IsStringLeer(LfdNr_Termin) Then
-            EvrovanMsgBox.Show("Die laufende Nummer des Arbeitsauftrages wurde nicht übergeben", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Die laufende Nummer des Arbeitsauftrages wurde nicht übergeben", EvrovanMsgBoxStyle.ButtonOKOnly)
             Stunden_Aus_Tabelle_Ermitteln = 0
             Exit Function
         End If
@@ -309,7 +309,7 @@ Public Class Berechnungen
 
 
         If UtilString.IsStringLeer(LfdNr_Termin) Then
-            EvrovanMsgBox.Show("Die laufende Nummer des Arbeitsauftrages wurde nicht übergeben", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Die laufende Nummer des Arbeitsauftrages wurde nicht übergeben", EvrovanMsgBoxStyle.ButtonOKOnly)
             Get_StundenLohnposSummeInEuro = 0
             Exit Function
         End If
@@ -319,7 +319,7 @@ Public Class Berechnungen
         Call Lohn_Stunden_Aus_Tabelle(MonteurNummer, VerrechnungsStzeProStunde, LohnKostenProStunde, LohnStunden, False)
         If UtilDouble.NZ(VerrechnungsStzeProStunde, 0) = 0 Then
             If MitMeldung = True Then
-                EvrovanMsgBox.Show("Bei dem Monteur wurde keine Lohnkosten pro Stunde hinterlegt - Berechnung nicht möglich", EvrovanMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("Bei dem Monteur wurde keine Lohnkosten pro Stunde hinterlegt - Berechnung nicht möglich", EvrovanMsgBoxStyle.ButtonOKOnly)
             End If
             Get_StundenLohnposSummeInEuro = 0
             Exit Function
@@ -331,7 +331,7 @@ Public Class Berechnungen
             Exit Function
         Else
             If MitMeldung = True Then
-                EvrovanMsgBox.Show("Bei diesem Auftrag ist keine Arbeitszeit hinterlegt - Berechnung nicht möglich", EvrovanMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("Bei diesem Auftrag ist keine Arbeitszeit hinterlegt - Berechnung nicht möglich", EvrovanMsgBoxStyle.ButtonOKOnly)
             End If
             Get_StundenLohnposSummeInEuro = 0
             Exit Function
@@ -343,7 +343,7 @@ Public Class Berechnungen
         Dim Vorgabe As New Vorgaben
 
         ' Each confirmation adds a new position, and nothing checks for an earlier one.
-        If EvrovanMsgBox.Show("Möchten Sie die benötigten Stunden jetzt in eine Lohnposition wandeln. Sollten Sie dies bereits getan haben, wird eine weitere Lohnposition angelegt", EvrovanMsgBoxStyle.YesNo, "In Lohnpos wandeln", "nicht wandeln", "Lohnposition erstellen") = EvrovanMsgBoxResult.No Then
+        If EvrovanMsgBox.Show("Möchten Sie die benötigten Stunden jetzt in eine Lohnposition wandeln. Sollten Sie dies bereits getan haben, wird eine weitere Lohnposition angelegt", EvrovanMsgBoxStyle.ButtonYesNo, "In Lohnpos wandeln", "nicht wandeln", "Lohnposition erstellen") = EvrovanMsgBoxResult.EvrovanNo Then
             Exit Sub
         End If
 
@@ -457,7 +457,7 @@ Public Class Berechnungen
         Meldung = UtilString.NZ(Kommando.Parameters("@Out_Meldung").Value, "")
         If MitMeldung = True Then
             If Not UtilString.IsStringLeer(Meldung) Then
-                EvrovanMsgBox.Show(Meldung, EvrovanMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show(Meldung, EvrovanMsgBoxStyle.ButtonOKOnly)
             End If
         End If
 

@@ -221,7 +221,7 @@ Public Class Monteure
     ''' </summary>
     Public Sub MonteurLohnkostenErmitteln()
 
-        Dim objAdresse As New Adresse(Me.MonteurNummer, AdrGruppe.Monteur)
+        Dim objAdresse As New Adresse(Me.MonteurNummer, AdrGruppe.Personal)
         objAdresse.Nachlesen()
 
         Me.LohnKostenProStunde_Eigen = UtilDouble.NZ(objAdresse.LohnkostenProStunde, 0)
@@ -248,7 +248,7 @@ Public Class Monteure
 
         ' Quotes in the name are doubled so the SQL literal stays intact. Returns 0 when no name
         ' is set.
-        Return UtilInt.NZ(RegieAuftrag.SqlConnector.DLookUp("Nummer", "Adressen", "Name1='" & Replace(MonteurName, "'", "''") & "' AND Gruppe=" & AdrGruppe.Monteur))
+        Return UtilInt.NZ(RegieAuftrag.SqlConnector.DLookUp("Nummer", "Adressen", "Name1='" & Replace(MonteurName, "'", "''") & "' AND Gruppe=" & AdrGruppe.Personal))
 
     End Function
 
@@ -266,7 +266,7 @@ Public Class Monteure
             Me.MonteurNummer = Me.MonteurNummer * -1
         End If
 
-        strReturn = UtilString.NZ(UtilString.Left(RegieAuftrag.SqlConnector.DLookUp("Name1", "Adressen", "Nummer=" & Me.MonteurNummer & " AND Gruppe=" & AdrGruppe.Monteur), 30))
+        strReturn = UtilString.NZ(UtilString.Left(RegieAuftrag.SqlConnector.DLookUp("Name1", "Adressen", "Nummer=" & Me.MonteurNummer & " AND Gruppe=" & AdrGruppe.Personal), 30))
 
         Return strReturn
 
@@ -285,7 +285,7 @@ Public Class Monteure
 #End Region
 
 End Class
-Public Class Daten
+Partial Public Class Daten
     Public Shared Property SqlConnector As New SqlConnector
     Public clsRegieauftrag As RegieAuftrag
     Private m_VorgangsNummer As String
@@ -353,9 +353,9 @@ Public Class Daten
                 ' Setting 2 appends the search name and setting 3 the first name line; the text is
                 ' then cut to 40 characters.
                 If VorgabenVerwalten.globalVorgaben().Stunden_Vorgabe = 2 Then
-                    strPosText = strPosText & " " & UtilString.NZ(RegieAuftrag.SqlConnector.DLookUp("SuchName", "Adressen", "Nummer=" & Me.m_Monteur & " AND Gruppe=" & AdrGruppe.Monteur), 0)
+                    strPosText = strPosText & " " & UtilString.NZ(RegieAuftrag.SqlConnector.DLookUp("SuchName", "Adressen", "Nummer=" & Me.m_Monteur & " AND Gruppe=" & AdrGruppe.Personal), 0)
                 ElseIf VorgabenVerwalten.globalVorgaben().Stunden_Vorgabe = 3 Then
-                    strPosText = strPosText & " " & UtilString.NZ(RegieAuftrag.SqlConnector.DLookUp("Name1", "Adressen", "Nummer=" & Me.m_Monteur & " AND Gruppe=" & AdrGruppe.Monteur), 0)
+                    strPosText = strPosText & " " & UtilString.NZ(RegieAuftrag.SqlConnector.DLookUp("Name1", "Adressen", "Nummer=" & Me.m_Monteur & " AND Gruppe=" & AdrGruppe.Personal), 0)
                 End If
                 strPosText = UtilString.NZLeft(strPosText, 40)
                 objPos.Text1 = (strPosText)

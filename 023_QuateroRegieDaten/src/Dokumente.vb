@@ -52,14 +52,14 @@ Partial Public Class EvrovanWarenKorb
                     ' same path is what gets stored for receiving.
                     m_EmpfangsVerzeichnis = strKundenpfad
                     Dim i As Integer = 1
-                    ProgLog.Anlegen(ProgLog.EvrovanModul.Aufträge_Mobil, "Dokumente - Dokumente vorhanden: " & UtilInt.NZ(tabAttachments.Rows.Count), ProgLog.Wichtigkeit.Normal)
+                    ProgLog.Anlegen(ProgLog.EvrovanModul.ABA_Online, "Dokumente - Dokumente vorhanden: " & UtilInt.NZ(tabAttachments.Rows.Count), ProgLog.Wichtigkeit.unkritisch)
                     For Each rAttachment As DataRow In tabAttachments.Rows
                         m_AttachmentGUID = CStr(rAttachment.Item("AttachmentGUID"))
                         ' GetAttachment and AttachmentsAblegen read the GUID and type from these
                         ' fields, so both must be set per row before the calls.
                         m_AttachmentTyp = CInt(rAttachment.Item("AttachmentTyp"))
                         If Me.GetAttachment() Then
-                            Dim blnEmail As Boolean = m_AttachmentTyp = AttachmentTyp.EMail
+                            Dim blnEmail As Boolean = m_AttachmentTyp = AttachmentTyp.Sonstiges
                             If CBool(Me.AttachmentsAblegen(blnEmail)) Then
                                 ' The result is True as soon as at least one attachment was
                                 ' stored, even if others failed.
@@ -137,13 +137,13 @@ Partial Public Class EvrovanWarenKorb
                     If m_rc = 0 Then
                         Return True
                     Else
-                        EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.Errors, "Dokumente - Fehler bei der Verbindung")
+                        EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.PictureCritical, "Dokumente - Fehler bei der Verbindung")
                         Return False
                     End If
                 Else
                     ' Without a basket there are no server or login details, so no call is made.
                     m_FehlerTxt = "Es wurde kein gültiger Warenkorb übergeben - senden nicht möglich"
-                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.Errors, "Dokumente - Fehler bei der Verbindung")
+                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.PictureCritical, "Dokumente - Fehler bei der Verbindung")
                     Return False
                 End If
             Catch ex As Exception
@@ -190,7 +190,7 @@ Partial Public Class EvrovanWarenKorb
                     Dim aryFi As IO.FileInfo() = di.GetFiles("*.png")
                     ' Senden reads m_AttachmentTyp from the field, so the type must be set before
                     ' each loop. PNG and JPG go as scan images.
-                    m_AttachmentTyp = AttachmentTyp.Doc_Scan_Bild
+                    m_AttachmentTyp = AttachmentTyp.Bild
                     For Each fi As FileInfo In aryFi
                         If CBool(Me.StartSenden(fi.FullName)) Then
                             ' A file is handed to PostausgangsDateiSichern only after its send
@@ -199,13 +199,13 @@ Partial Public Class EvrovanWarenKorb
                         End If
                     Next
                     aryFi = di.GetFiles("*.jpg")
-                    m_AttachmentTyp = AttachmentTyp.Doc_Scan_Bild
+                    m_AttachmentTyp = AttachmentTyp.Bild
                     For Each fi As FileInfo In aryFi
                         If CBool(Me.StartSenden(fi.FullName)) Then
                             Call AuftragsDaten.PostausgangsDateiSichern(Me.VorgangsNummer, fi.FullName)
                         End If
                     Next
-                    m_AttachmentTyp = AttachmentTyp.WordDokument
+                    m_AttachmentTyp = AttachmentTyp.Sonstiges
                     ' "*.doc*" matches both .doc and .docx.
                     aryFi = di.GetFiles("*.doc*")
                     For Each fi As FileInfo In aryFi
@@ -214,7 +214,7 @@ Partial Public Class EvrovanWarenKorb
                         End If
                     Next
                     ' PDF files are sent with the same type as Word files.
-                    m_AttachmentTyp = AttachmentTyp.WordDokument
+                    m_AttachmentTyp = AttachmentTyp.Sonstiges
                     aryFi = di.GetFiles("*.pdf")
                     For Each fi As FileInfo In aryFi
                         If CBool(Me.StartSenden(fi.FullName)) Then
@@ -345,13 +345,13 @@ Partial Public Class EvrovanWarenKorb
                 End If
                 If m_rc = 0 Then
                     If Anzahl > 0 Then
-                        EvrovanMsgBox.Show("Stammdaten:" & Anzahl.ToString & " " & Meldungstext & " wurden erfolgreich übertragen", EvrovanMsgBoxStyle.Information, "Stammdaten auf Webservice")
+                        EvrovanMsgBox.Show("Stammdaten:" & Anzahl.ToString & " " & Meldungstext & " wurden erfolgreich übertragen", EvrovanMsgBoxStyle.PictureInformation, "Stammdaten auf Webservice")
                     Else
-                        EvrovanMsgBox.Show("Stammdaten:" & Meldungstext & " wurden erfolgreich übertragen", EvrovanMsgBoxStyle.Information, "Stammdaten auf Webservice")
+                        EvrovanMsgBox.Show("Stammdaten:" & Meldungstext & " wurden erfolgreich übertragen", EvrovanMsgBoxStyle.PictureInformation, "Stammdaten auf Webservice")
                     End If
                     Return True
                 Else
-                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.Errors, "Sende Stammdaten - Fehler bei der Verbindung")
+                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.PictureCritical, "Sende Stammdaten - Fehler bei der Verbindung")
                     Return False
                 End If
             Catch ex As Exception
@@ -399,10 +399,10 @@ Partial Public Class EvrovanWarenKorb
                 ' caller unpacks with the type the server used.
                 Me.PackTyp = UtilInt.NZ((myCmd.Parameters("@Packtyp").Value))
                 If m_rc = 0 Then
-                    EvrovanMsgBox.Show("Stammdaten:" & Me.Bezeichnung & " wurden erfolgreich empfangen", EvrovanMsgBoxStyle.Information, "Stammdaten vom Webservice abrufen")
+                    EvrovanMsgBox.Show("Stammdaten:" & Me.Bezeichnung & " wurden erfolgreich empfangen", EvrovanMsgBoxStyle.PictureInformation, "Stammdaten vom Webservice abrufen")
                     Return True
                 Else
-                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.Errors, "Stammdaten - Fehler bei der Verbindung")
+                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.PictureCritical, "Stammdaten - Fehler bei der Verbindung")
                     Return False
                 End If
             Catch ex As Exception

@@ -8,14 +8,12 @@ Partial Public Class EvrovanWarenKorb
 
     Partial Public Class AuftragsDaten
 
-        Public Property m_Warenkorb As Warenkorb
-        Private Property m_UGL_Warenkorb As Warenkorb
 
         ''' <summary>
         ''' Sends the basket, or only a status when m_Warenkorb is Nothing. The default status is
-        ''' eBestellt.
+        ''' Neu.
         ''' </summary>
-        Private Function SendeAuftrag(Optional ByVal Status As WebService.TelbeNia.NotebookAbgleich.StatusTyp = WebService.TelbeNia.NotebookAbgleich.StatusTyp.eBestellt) As Boolean
+        Private Function SendeAuftrag(Optional ByVal Status As WebService.TelbeNia.NotebookAbgleich.StatusTyp = WebService.TelbeNia.NotebookAbgleich.StatusTyp.Neu) As Boolean
             Try
                 Dim blnMitAusstattungUndMesswerten As Boolean = False
                 Dim AS_XML As String = ""
@@ -24,8 +22,8 @@ Partial Public Class EvrovanWarenKorb
                     ' Equipment and measurement data go along only for field service, or for a
                     ' notebook when the global setting is on. All other site types send the basket
                     ' alone.
-                    If m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.eAußendienst OrElse (m_Standort = Quatero.WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.eNotebook And VorgabenVerwalten.globalVorgaben().Warenkorb_MitAusstattungUndMessewerteSenden) Then
-                        If m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.eAußendienst Then
+                    If m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.IPad OrElse (m_Standort = Quatero.WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.Notebook And VorgabenVerwalten.globalVorgaben().Warenkorb_MitAusstattungUndMessewerteSenden) Then
+                        If m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.IPad Then
                             Dim clsABA_AM As New AusstattungUndMesswerte(True, m_Warenkorb.Angebotsnummer, m_Warenkorb.AuftragsGUID)
                             AS_XML = clsABA_AM.GetAusstattungWarenkorb
                             MW_XML = clsABA_AM.GetMesswerteWarenkorb
@@ -35,7 +33,7 @@ Partial Public Class EvrovanWarenKorb
                             ' Older orders without a frame are resolved through Kleinteilkopf.
                             ' Without an equipment number nothing is added and the basket is sent
                             ' alone.
-                            If Not NumLeer(AS_Neu) Then
+                            If Not UtilDouble.NumLeer(AS_Neu) Then
                                 Dim clsAM As New AusstattungUndMesswerte(True)
                                 clsAM.AussatattungsNummer = AS_Neu
 
@@ -113,8 +111,8 @@ Partial Public Class EvrovanWarenKorb
 
                 ' For field service the site type is forced onto the shared object and remains set
                 ' after this call.
-                If m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.eAußendienst Then
-                    m_clsEvrovanWarenKorb.AuftragsTyp = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.eAußendienst
+                If m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.IPad Then
+                    m_clsEvrovanWarenKorb.AuftragsTyp = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.IPad
                 End If
                 cmd.Parameters.AddWithValue("@Typ", m_clsEvrovanWarenKorb.AuftragsTyp)
 
@@ -151,10 +149,10 @@ Partial Public Class EvrovanWarenKorb
                 ' and logs the code.
                 If m_rc = 0 Then
                     SendeAuftrag = True
-                    ProgLog.Anlegen(ProgLog.EvrovanModul.Webservice, "Aufträge Senden", ProgLog.Wichtigkeit.Diagnose)
+                    ProgLog.Anlegen(ProgLog.EvrovanModul.ABA_Online, "Aufträge Senden", ProgLog.Wichtigkeit.unkritisch)
                 Else
-                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.DefaultButton1 + EvrovanMsgBoxStyle.Critical + vbOKOnly, "Sende Auftrag - Fehler bei der Verbindung")
-                    ProgLog.Anlegen(ProgLog.EvrovanModul.Webservice, "Aufträge Senden - Fehler: " & m_rc.ToString, ProgLog.Wichtigkeit.Warnung)
+                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.DefaultButtonYes + EvrovanMsgBoxStyle.PictureCritical + vbOKOnly, "Sende Auftrag - Fehler bei der Verbindung")
+                    ProgLog.Anlegen(ProgLog.EvrovanModul.ABA_Online, "Aufträge Senden - Fehler: " & m_rc.ToString, ProgLog.Wichtigkeit.kritisch)
                     SendeAuftrag = False
                 End If
             Catch ex As Exception
@@ -233,12 +231,12 @@ Partial Public Class EvrovanWarenKorb
                     m_UGL_Warenkorb = WebService.TelbeNia.WarenkorbXML.Warenkorb.Deserialize(cmd.Parameters("@Warenkorb").Value)
                     UGL_PositionenEinfügen(VorgangsNummer)
 
-                    ProgLog.Anlegen(ProgLog.EvrovanModul.Webservice, "UGL Daten abgerufen", ProgLog.Wichtigkeit.Diagnose)
+                    ProgLog.Anlegen(ProgLog.EvrovanModul.ABA_Online, "UGL Daten abgerufen", ProgLog.Wichtigkeit.unkritisch)
 
                     Return True
                 Else
-                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.DefaultButton1 + EvrovanMsgBoxStyle.Critical + vbOKOnly, "UGL Daten abrufen - Fehler bei der Verbindung")
-                    ProgLog.Anlegen(ProgLog.EvrovanModul.Webservice, "UGS Daten abgerufen - Fehler: " & m_rc.ToString, ProgLog.Wichtigkeit.Warnung)
+                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.DefaultButtonYes + EvrovanMsgBoxStyle.PictureCritical + vbOKOnly, "UGL Daten abrufen - Fehler bei der Verbindung")
+                    ProgLog.Anlegen(ProgLog.EvrovanModul.ABA_Online, "UGS Daten abgerufen - Fehler: " & m_rc.ToString, ProgLog.Wichtigkeit.kritisch)
                     Return False
                 End If
             Catch ex As Exception
@@ -302,8 +300,8 @@ Partial Public Class EvrovanWarenKorb
 
                     ' Field service always takes equipment and measurement data. A notebook takes
                     ' them only when the global setting is on.
-                    If VorgabenVerwalten.globalVorgaben().Warenkorb_MitAusstattungUndMessewerteSenden Or m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.eAußendienst Then
-                        If m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.eNotebook Then
+                    If VorgabenVerwalten.globalVorgaben().Warenkorb_MitAusstattungUndMessewerteSenden Or m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.IPad Then
+                        If m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.Notebook Then
                             Dim clsABA_AM As New AusstattungUndMesswerte(True, m_Warenkorb.AuftragsGUID, m_Warenkorb.Angebotsnummer)
 
                             clsABA_AM.Ausstattung = cmd.Parameters("@Ausstattung").Value
@@ -318,7 +316,7 @@ Partial Public Class EvrovanWarenKorb
                             If Not UtilString.IsStringLeer(clsABA_AM.Messwerte) Then
                                 clsABA_AM.SetMesswerteWarenkorb()
                             End If
-                        ElseIf m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.eAußendienst Then
+                        ElseIf m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.IPad Then
                             ' Field service writes both parts in one go, whether or not they are
                             ' empty.
                             Dim clsABA_AM As New KT_ABA_Notebook(m_Warenkorb.AuftragsGUID, m_Warenkorb.Angebotsnummer)
@@ -329,11 +327,11 @@ Partial Public Class EvrovanWarenKorb
 
                     End If
 
-                    ProgLog.Anlegen(ProgLog.EvrovanModul.Webservice, "Aufträge abrufen", ProgLog.Wichtigkeit.Diagnose)
+                    ProgLog.Anlegen(ProgLog.EvrovanModul.ABA_Online, "Aufträge abrufen", ProgLog.Wichtigkeit.unkritisch)
                     Return True
                 Else
-                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.DefaultButton1 + EvrovanMsgBoxStyle.Critical + vbOKOnly, "Hole Auftrag - Fehler bei der Verbindung")
-                    ProgLog.Anlegen(ProgLog.EvrovanModul.Webservice, "Aufträge abrufen - Fehler: " & m_rc.ToString, ProgLog.Wichtigkeit.Warnung)
+                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.DefaultButtonYes + EvrovanMsgBoxStyle.PictureCritical + vbOKOnly, "Hole Auftrag - Fehler bei der Verbindung")
+                    ProgLog.Anlegen(ProgLog.EvrovanModul.ABA_Online, "Aufträge abrufen - Fehler: " & m_rc.ToString, ProgLog.Wichtigkeit.kritisch)
                     Return False
                 End If
 
@@ -354,43 +352,43 @@ Partial Public Class EvrovanWarenKorb
         End Function
 
         Public Sub Auftrag_AufTeilerledigtSetzen_Note(ByVal GeräteNummer As Integer, ByVal AuftragGUID As String, ByVal Vorgang As String, Optional ByVal StatusTextFürArbeitsauftrag As String = "teilerled. WEB")
-            AuftragStatusAufWebServiceSetzen(WebService.TelbeNia.NotebookAbgleich.StatusTyp.eTeilerledigt, GeräteNummer, AuftragGUID, Vorgang, False, StatusTextFürArbeitsauftrag)
+            AuftragStatusAufWebServiceSetzen(WebService.TelbeNia.NotebookAbgleich.StatusTyp.TeilErledigt, GeräteNummer, AuftragGUID, Vorgang, False, StatusTextFürArbeitsauftrag)
         End Sub
 
         Public Sub Auftrag_AufLeistungErbrachtSetzen_Note(ByVal GeräteNummer As Integer, ByVal AuftragGUID As String, ByVal Vorgang As String, Optional ByVal StatusTextFürArbeitsauftrag As String = "erledigt WEB")
-            AuftragStatusAufWebServiceSetzen(WebService.TelbeNia.NotebookAbgleich.StatusTyp.eErledigt, GeräteNummer, AuftragGUID, Vorgang, False, StatusTextFürArbeitsauftrag)
+            AuftragStatusAufWebServiceSetzen(WebService.TelbeNia.NotebookAbgleich.StatusTyp.LeistungErbracht, GeräteNummer, AuftragGUID, Vorgang, False, StatusTextFürArbeitsauftrag)
         End Sub
 
         Public Sub Auftrag_AufGesehenSetzen(ByVal GeräteNummer As Integer, ByVal AuftragGUID As String, ByVal Vorgang As String, Optional ByVal StatusTextFürArbeitsauftrag As String = "in Bearbeitung")
             ' For field service the configured text replaces the passed status text.
-            If m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.eAußendienst Then
+            If m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.IPad Then
                 StatusTextFürArbeitsauftrag = VorgabenVerwalten.globalVorgaben().Web_ABA_NachEmpfang_AufNote
             End If
 
-            AuftragStatusAufWebServiceSetzen(WebService.TelbeNia.NotebookAbgleich.StatusTyp.eInBearbeitung, GeräteNummer, AuftragGUID, Vorgang, False, StatusTextFürArbeitsauftrag)
+            AuftragStatusAufWebServiceSetzen(WebService.TelbeNia.NotebookAbgleich.StatusTyp.Gesehen, GeräteNummer, AuftragGUID, Vorgang, False, StatusTextFürArbeitsauftrag)
         End Sub
 
         Public Sub Auftrag_AufErledigtSetzen(ByVal GeräteNummer As Integer, ByVal AuftragGUID As String, ByVal Vorgang As String, Optional ByVal StatusTextFürArbeitsauftrag As String = "erledigt WEB")
-            AuftragStatusAufWebServiceSetzen(WebService.TelbeNia.NotebookAbgleich.StatusTyp.eAbgeschlossen, GeräteNummer, AuftragGUID, Vorgang, False, StatusTextFürArbeitsauftrag)
+            AuftragStatusAufWebServiceSetzen(WebService.TelbeNia.NotebookAbgleich.StatusTyp.Erledigt, GeräteNummer, AuftragGUID, Vorgang, False, StatusTextFürArbeitsauftrag)
         End Sub
 
 
         Public Sub Auftrag_AufArchiviertSetzen(ByVal GeräteNummer As Integer, ByVal AuftragGUID As String, ByVal Vorgang As String, Optional ByVal StatusTextFürArbeitsauftrag As String = "archiviert WEB")
-            AuftragStatusAufWebServiceSetzen(WebService.TelbeNia.NotebookAbgleich.StatusTyp.eArchiviert, GeräteNummer, AuftragGUID, Vorgang, False, StatusTextFürArbeitsauftrag)
+            AuftragStatusAufWebServiceSetzen(WebService.TelbeNia.NotebookAbgleich.StatusTyp.Archiviert, GeräteNummer, AuftragGUID, Vorgang, False, StatusTextFürArbeitsauftrag)
         End Sub
 
         Public Sub Auftrag_AufStorniertSetzen(ByVal GeräteNummer As Integer, ByVal AuftragGUID As String, ByVal Vorgang As String, Optional ByVal StatusTextFürArbeitsauftrag As String = "storniert WEB")
-            AuftragStatusAufWebServiceSetzen(WebService.TelbeNia.NotebookAbgleich.StatusTyp.eStorniert, GeräteNummer, AuftragGUID, Vorgang, False, StatusTextFürArbeitsauftrag)
+            AuftragStatusAufWebServiceSetzen(WebService.TelbeNia.NotebookAbgleich.StatusTyp.StorniertVomBuero, GeräteNummer, AuftragGUID, Vorgang, False, StatusTextFürArbeitsauftrag)
         End Sub
 
         Public Sub Auftrag_AufAbgelehntSetzen(ByVal GeräteNummer As Integer, ByVal AuftragGUID As String, ByVal Vorgang As String, Optional ByVal StatusTextFürArbeitsauftrag As String = "abgelehnt WEB")
-            AuftragStatusAufWebServiceSetzen(WebService.TelbeNia.NotebookAbgleich.StatusTyp.eAbgelehnt, GeräteNummer, AuftragGUID, Vorgang, False, StatusTextFürArbeitsauftrag)
+            AuftragStatusAufWebServiceSetzen(WebService.TelbeNia.NotebookAbgleich.StatusTyp.VomHandwerkerAbgelehnt, GeräteNummer, AuftragGUID, Vorgang, False, StatusTextFürArbeitsauftrag)
         End Sub
 
         Private Sub AuftragStatusAufWebServiceSetzen(ByVal Status As WebService.TelbeNia.NotebookAbgleich.StatusTyp, ByVal GeräteNummer As Integer, ByVal AuftragGUID As String, ByVal Vorgang As String, Optional ByVal AuftragStornieren As Boolean = False, Optional ByVal StatusTextFürArbeitsauftrag As String = "")
             ' On a notebook the order is first removed from the device and its equipment and
             ' measurement values are unlocked, before the status is sent.
-            If m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.eNotebook Then
+            If m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.Notebook Then
                 Dim PDALink As New PDA_LINK(GeräteNummer)
 
                 PDALink.DatenAufPDA = False
@@ -401,7 +399,7 @@ Partial Public Class EvrovanWarenKorb
 
                 Kundendienst.Allgemein.KDMesswerteProvider.MesswerteSetGesperrt(GetAusstattungsNummerFromVorgang(Vorgang), False)
 
-                ProgLog.Anlegen(ProgLog.EvrovanModul.Webservice, "Auftrag lokal freigegeben: " & Vorgang & ", Gerät:" & GeräteNummer.ToString, ProgLog.Wichtigkeit.Diagnose)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.ABA_Online, "Auftrag lokal freigegeben: " & Vorgang & ", Gerät:" & GeräteNummer.ToString, ProgLog.Wichtigkeit.unkritisch)
             End If
 
             Warenkorb_Status_Update(AuftragGUID, GeräteNummer, Status)
@@ -411,7 +409,7 @@ Partial Public Class EvrovanWarenKorb
                 ' A work order already marked "abgelehnt WEB" keeps that text. No later status
                 ' overwrites it.
                 If Not RegieAuftrag.SqlConnector.RunSql("Update KleinteilKopf SET ABA_Status='" & Replace(StatusTextFürArbeitsauftrag, "'", "''") & "' WHERE Nummer='" & Replace(UtilString.NZ(Vorgang), "'", "''") & "' AND ABA_Status<>'abgelehnt WEB'") Then
-                    EvrovanMsgBox.Show("Der Status bei Vorgang: " & UtilString.NZ(Vorgang) & " konnte nicht verändert werden", EvrovanMsgBoxStyle.DefaultButton1 Or EvrovanMsgBoxStyle.Critical Or vbOKOnly)
+                    EvrovanMsgBox.Show("Der Status bei Vorgang: " & UtilString.NZ(Vorgang) & " konnte nicht verändert werden", EvrovanMsgBoxStyle.DefaultButtonYes Or EvrovanMsgBoxStyle.PictureCritical Or vbOKOnly)
                 End If
             End If
 
@@ -420,11 +418,11 @@ Partial Public Class EvrovanWarenKorb
         Private Function AuftragHolenZugelassen(ByVal r As DataRow) As Boolean
             ' A notebook may fetch only rejected, done or partly done orders, field service only
             ' ordered ones. Any other site type may fetch nothing.
-            If m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.eNotebook Then
+            If m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.Notebook Then
                 '-> AbgelehntWEB, teilerledigtWEB; erledigtWEB
-                Return UtilInt.NZ(r("Status")) = WebService.TelbeNia.NotebookAbgleich.StatusTyp.eAbgelehnt Or UtilInt.NZ(r("Status")) = WebService.TelbeNia.NotebookAbgleich.StatusTyp.eErledigt Or UtilInt.NZ(r("Status")) = WebService.TelbeNia.NotebookAbgleich.StatusTyp.eTeilerledigt
-            ElseIf m_Standort = Quatero.WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.eAußendienst Then
-                Return UtilInt.NZ(r("Status")) = WebService.TelbeNia.NotebookAbgleich.StatusTyp.eBestellt
+                Return UtilInt.NZ(r("Status")) = WebService.TelbeNia.NotebookAbgleich.StatusTyp.VomHandwerkerAbgelehnt Or UtilInt.NZ(r("Status")) = WebService.TelbeNia.NotebookAbgleich.StatusTyp.LeistungErbracht Or UtilInt.NZ(r("Status")) = WebService.TelbeNia.NotebookAbgleich.StatusTyp.TeilErledigt
+            ElseIf m_Standort = Quatero.WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.IPad Then
+                Return UtilInt.NZ(r("Status")) = WebService.TelbeNia.NotebookAbgleich.StatusTyp.Neu
             Else
                 Return False
             End If
@@ -474,7 +472,7 @@ Partial Public Class EvrovanWarenKorb
                 ' SendeAuftrag sends m_AuftragsGUID as @AuftragsGUID, so it must point at this
                 ' order before the call.
                 m_AuftragsGUID = AuftragGUID
-                Dim tmpWebService As New Warenkorb
+                Dim tmpWebService As New Quatero.WebService.TelbeNia.WarenkorbXML.Warenkorb
                 tmpWebService = m_Warenkorb
                 ' Clearing the basket makes SendeAuftrag send an empty @Warenkorb and skip
                 ' equipment and measurement data, so only the status goes out. The basket is
@@ -488,7 +486,7 @@ Partial Public Class EvrovanWarenKorb
 
                 Dim erg As Boolean = SendeAuftrag(Status)
                 If erg Then
-                    ProgLog.Anlegen(ProgLog.EvrovanModul.Webservice, "Auftragsliste: Status geändert", ProgLog.Wichtigkeit.Diagnose)
+                    ProgLog.Anlegen(ProgLog.EvrovanModul.ABA_Online, "Auftragsliste: Status geändert", ProgLog.Wichtigkeit.unkritisch)
                 End If
                 m_Warenkorb = tmpWebService
                 Return erg

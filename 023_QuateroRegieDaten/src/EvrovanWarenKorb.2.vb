@@ -81,7 +81,7 @@ Partial Public Class EvrovanWarenKorb
 
 
                             Try
-                                If UtilInt.NZ(row("Status")) = WebService.TelbeNia.NotebookAbgleich.StatusTyp.Geleisted Or UtilInt.NZ(row("Status")) = WebService.TelbeNia.NotebookAbgleich.StatusTyp.Erledigt Then
+                                If UtilInt.NZ(row("Status")) = WebService.TelbeNia.NotebookAbgleich.StatusTyp.LeistungErbracht Or UtilInt.NZ(row("Status")) = WebService.TelbeNia.NotebookAbgleich.StatusTyp.Erledigt Then
                                     ' For Geleisted and Erledigt the stored count is AnzDok minus
                                     ' 2, so 5 becomes 3. For other statuses it is AnzDok. If
                                     ' reading the value throws, AnzahlDokumente is left out of the
@@ -113,7 +113,7 @@ Partial Public Class EvrovanWarenKorb
                         Else
                             'Auftrag, welcher im Notebook auf neu steht, aber bereits von einem MItarbeiter in Bearbeitung ist
                             'auf erledigt WEB setzen und wieder freigeben
-                            EvrovanMsgBox.Show("Auftrag: " & UtilString.NZ(row("VorgangsNr")) & " wird auf dem Webservice auf erledigt gesetzt und im Regieprogramm wieder freigegeben", EvrovanMsgBoxStyle.Exclamation)
+                            EvrovanMsgBox.Show("Auftrag: " & UtilString.NZ(row("VorgangsNr")) & " wird auf dem Webservice auf erledigt gesetzt und im Regieprogramm wieder freigegeben", EvrovanMsgBoxStyle.PictureExclamation)
                             ' Rows failing the plausibility check are not inserted. Instead the
                             ' order is set to erledigt on the web service for the device in
                             ' FuerMitarbeiterNr.
@@ -154,7 +154,7 @@ Partial Public Class EvrovanWarenKorb
                 ' The output parameters are checked first. With a nonzero @rc, EndExecuteReader is
                 ' not called and the grid callback is not invoked.
                 If Not m_rc = 0 Then
-                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.Exclamation Or EvrovanMsgBoxStyle.OkOnly, "Auftragsliste CallBack - Fehler bei der Verbindung")
+                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.PictureExclamation Or EvrovanMsgBoxStyle.ButtonOKOnly, "Auftragsliste CallBack - Fehler bei der Verbindung")
                 Else
                     reader = cmd.EndExecuteReader(result)
                     Dim dt As New DataTable
@@ -285,7 +285,7 @@ Partial Public Class EvrovanWarenKorb
                             RegieAuftrag.SqlConnector.RunSql("Update Regie_EvrovanWaren_AuftragsListe SET Verarbeiten=1 WHERE Status=" & WebService.TelbeNia.NotebookAbgleich.StatusTyp.Neu & " AND ProgID='" & Replace(UtilString.NZ(clsEvrovanWarenKorb.ProgID), "'", "''") & "'")
                         ElseIf clsEvrovanWarenKorb.Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.Montage Then
                             'Nur Neue Aufträge UpDate Montage
-                            RegieAuftrag.SqlConnector.RunSql("Update Regie_EvrovanWaren_AuftragsListe SET Verarbeiten=1 WHERE Status=" & WebService.TelbeNia.NotebookAbgleich.StatusTyp.Geleisted & " AND ProgID='" & Replace(UtilString.NZ(clsEvrovanWarenKorb.ProgID), "'", "''") & "'")
+                            RegieAuftrag.SqlConnector.RunSql("Update Regie_EvrovanWaren_AuftragsListe SET Verarbeiten=1 WHERE Status=" & WebService.TelbeNia.NotebookAbgleich.StatusTyp.LeistungErbracht & " AND ProgID='" & Replace(UtilString.NZ(clsEvrovanWarenKorb.ProgID), "'", "''") & "'")
                         End If
                     End If
 
@@ -312,7 +312,7 @@ Partial Public Class EvrovanWarenKorb
 
         Private Sub AuftragsstornosChecken()
             ' The inner join picks only cancelled orders that still have a KleinteilKopf record.
-            Dim sql As String = "SELECT [VorgangsNr] AS Vorgang, Status,[AuftragsGUID], [xmlGUID], dbo.Regie_GetValidMonteurNummer(MitarbeiterNr) as Monteur, FuerMitarbeiterNr as GeräteNummer, geplanterTermin,Arbeit_Name, Arbeit_Ort FROM Regie_EvrovanWaren_AuftragsListe_View " & " INNER JOIN KleinteilKopf ON (KleinteilKopf.Nummer=Regie_EvrovanWaren_AuftragsListe_View.VorgangsNr) " & " WHERE Status=" & WebService.TelbeNia.NotebookAbgleich.StatusTyp.Storniert & " AND ProgID='" & Replace(UtilString.NZ(clsEvrovanWarenKorb.ProgID), "'", "''") & "'"
+            Dim sql As String = "SELECT [VorgangsNr] AS Vorgang, Status,[AuftragsGUID], [xmlGUID], dbo.Regie_GetValidMonteurNummer(MitarbeiterNr) as Monteur, FuerMitarbeiterNr as GeräteNummer, geplanterTermin,Arbeit_Name, Arbeit_Ort FROM Regie_EvrovanWaren_AuftragsListe_View " & " INNER JOIN KleinteilKopf ON (KleinteilKopf.Nummer=Regie_EvrovanWaren_AuftragsListe_View.VorgangsNr) " & " WHERE Status=" & WebService.TelbeNia.NotebookAbgleich.StatusTyp.StorniertVomBuero & " AND ProgID='" & Replace(UtilString.NZ(clsEvrovanWarenKorb.ProgID), "'", "''") & "'"
             Try
                 Dim dt As DataTable = RegieAuftrag.SqlConnector.GetData(sql)
 
@@ -327,7 +327,7 @@ Partial Public Class EvrovanWarenKorb
 
                         'lösche den Vorgang automatisch
                         EvrovanMsgBox.Show("Lösche Vorgang: " & UtilString.NZ(row("Vorgang")) & ", " & UtilString.NZ(row("geplanterTermin")) & ", " & UtilString.NZ(row("Arbeit_Name")))
-                        Dim vorgangsDaten As New EvrovanWarenKorb.Daten(row("Vorgang"))
+                        Dim vorgangsDaten As New Daten(row("Vorgang"))
 
                         vorgangsDaten.AuftragLesen()
                         vorgangsDaten.clsRegieauftrag.Auftrag.Löschen(True)
@@ -345,7 +345,7 @@ Partial Public Class EvrovanWarenKorb
             EvrovanCloudGerätPrüfen()
             FilterFürAuftragsliste = "1=1"
             ' Initial marking comes from the global setting Warenkorb_EmpfangenenABA_Anhaken.
-            AufträgeBeimEinlesenMarkiert = UtilBool.NZ(Basis.Vorgaben.VorgabenVerwalten.globalVorgaben.Warenkorb_EmpfangenenABA_Anhaken)
+            AufträgeBeimEinlesenMarkiert = UtilBool.NZ(VorgabenVerwalten.globalVorgaben.Warenkorb_EmpfangenenABA_Anhaken)
         End Sub
 
         Public Sub New(Status As WebService.TelbeNia.NotebookAbgleich.StatusTyp, Gerät As WebService.TelbeNia.NotebookAbgleich.AuftragsTyp, clsEvrovanWarenKorb As EvrovanWarenKorb)
@@ -396,7 +396,6 @@ Partial Public Class EvrovanWarenKorb
 
 #End Region
 
-        Public Property VorgangsNummer As String
         Public Property TerminNummer As String
         Public Property AttachmentStatus As WebService.TelbeNia.NotebookAbgleich.AttachmentStatusTyp
 
@@ -405,7 +404,6 @@ Partial Public Class EvrovanWarenKorb
 
         Private m_Geräte_Nummer As Integer
 
-        Public Property SendMail As Boolean
 
 #Region " private"
 
@@ -450,7 +448,7 @@ Partial Public Class EvrovanWarenKorb
                 If m_rc = 0 Then
                     Return dt
                 Else
-                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.Exclamation Or EvrovanMsgBoxStyle.OkOnly, "Attachmentliste - Fehler bei der Verbindung")
+                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.PictureExclamation Or EvrovanMsgBoxStyle.ButtonOKOnly, "Attachmentliste - Fehler bei der Verbindung")
                     Return Nothing
                 End If
             Catch ex As Exception

@@ -14,21 +14,6 @@ Imports Quatero.Basis.Registry
 Partial Public Class EvrovanWarenKorb
     Partial Public Class Dokumente
 
-        ''' <summary>
-        ''' The methods pass state to each other through these fields. Per attachment,
-        ''' m_AttachmentGUID, m_AttachmentTyp, m_Dateiname and VorgangsNummer must be set before
-        ''' AttachmentsAblegen runs, so calls must not interleave.
-        ''' </summary>
-        Protected m_clsEvrovanWarenKorb As EvrovanWarenKorb 'Elternklasse
-
-        Private m_Standort As WebService.TelbeNia.NotebookAbgleich.AuftragsTyp
-        Private m_Dateiname As String          ' Empfangene Dateiname
-        Private m_SpeichernUnter As String
-        Private m_rc As Long
-        Private m_FehlerTxt As String
-        Private m_EmpfangsVerzeichnis As String
-        Private m_AttachmentGUID As String
-        Private m_AttachmentTyp As WebService.TelbeNia.NotebookAbgleich.AttachmentTyp
 
         ''' <summary>
         ''' This sets the attachment m_AttachmentGUID to AttachmentStatus. The returned table is
@@ -42,7 +27,7 @@ Partial Public Class EvrovanWarenKorb
                 ' A 120-space value gives the InputOutput string parameter a size of 120, so
                 ' the procedure can return up to 120 characters of error text.
                 m_FehlerTxt = Space(120)
-                cmdSql.Connection = SqlConnector.GetSqlConNeu
+                cmdSql.Connection = RegieAuftrag.SqlConnector.GetSqlConNeu
                 ' A value of -1 is written back as 0 on the parent object. This is a side
                 ' effect that stays after the call.
                 If m_clsEvrovanWarenKorb.FuerMitarbeiterNrFld = -1 Then
@@ -52,7 +37,7 @@ Partial Public Class EvrovanWarenKorb
                 cmdSql.CommandType = CommandType.StoredProcedure
                 cmdSql.CommandText = "NotebookAbgleich_SetAttachmentStatus"
                 cmdSql.Parameters.AddWithValue("@Evrovan_ServerNr", m_clsEvrovanWarenKorb.Evrovan_ServerNr)
-                cmdSql.Parameters.AddWithValue("@MDEVersion", Globals.ProgrammVersion)
+                cmdSql.Parameters.AddWithValue("@MDEVersion", App.Globals.ProgrammVersion)
                 cmdSql.Parameters.AddWithValue("@Evrovan_Kdnr", m_clsEvrovanWarenKorb.Evrovan_KdNr)
                 cmdSql.Parameters.AddWithValue("@MitarbeiterNr", m_clsEvrovanWarenKorb.MitarbeiterNrFld)
                 cmdSql.Parameters.AddWithValue("@Benutzer", m_clsEvrovanWarenKorb.Benutzer)
@@ -63,7 +48,7 @@ Partial Public Class EvrovanWarenKorb
                 cmdSql.Parameters("@rc").Direction = ParameterDirection.InputOutput
                 cmdSql.Parameters.AddWithValue("@FehlerTxt", m_FehlerTxt)
                 cmdSql.Parameters("@FehlerTxt").Direction = ParameterDirection.InputOutput
-                Dim c_dt_AuftragDaten As DataTable = SqlConnector.GetData(cmdSql)
+                Dim c_dt_AuftragDaten As DataTable = RegieAuftrag.SqlConnector.GetData(cmdSql)
                 ' NZ maps a DBNull output to 0 or an empty string.
                 m_rc = UtilInt.NZ(cmdSql.Parameters("@rc").Value)
                 m_FehlerTxt = UtilString.NZ(cmdSql.Parameters("@FehlerTxt").Value)
@@ -73,7 +58,7 @@ Partial Public Class EvrovanWarenKorb
                 If m_rc = 0 Then
                     Return c_dt_AuftragDaten
                 Else
-                    EvrovanMsgBox.Show(m_FehlerTxt, ,
+                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.ButtonOKOnly,
                               "SetAttachmentStatus - Fehler bei der Verbindung")
                     Return Nothing
                 End If
@@ -94,7 +79,7 @@ Partial Public Class EvrovanWarenKorb
 
                 m_rc = 0
                 m_FehlerTxt = Space(120)
-                cmdSql.Connection = SqlConnector.GetSqlConNeu
+                cmdSql.Connection = RegieAuftrag.SqlConnector.GetSqlConNeu
                 If m_clsEvrovanWarenKorb.FuerMitarbeiterNrFld = -1 Then
                     m_clsEvrovanWarenKorb.FuerMitarbeiterNrFld = 0
                 End If
@@ -102,7 +87,7 @@ Partial Public Class EvrovanWarenKorb
                 cmdSql.CommandType = CommandType.StoredProcedure
                 cmdSql.CommandText = "NotebookAbgleich_GetAttachmentsByStatus"
                 cmdSql.Parameters.AddWithValue("@Evrovan_ServerNr", m_clsEvrovanWarenKorb.Evrovan_ServerNr)
-                cmdSql.Parameters.AddWithValue("@MDEVersion", Globals.ProgrammVersion)
+                cmdSql.Parameters.AddWithValue("@MDEVersion", App.Globals.ProgrammVersion)
                 cmdSql.Parameters.AddWithValue("@Evrovan_Kdnr", m_clsEvrovanWarenKorb.Evrovan_KdNr)
                 cmdSql.Parameters.AddWithValue("@MitarbeiterNr", m_clsEvrovanWarenKorb.MitarbeiterNrFld)
                 cmdSql.Parameters.AddWithValue("@Benutzer", m_clsEvrovanWarenKorb.Benutzer)
@@ -112,7 +97,7 @@ Partial Public Class EvrovanWarenKorb
                 cmdSql.Parameters("@rc").Direction = ParameterDirection.InputOutput
                 cmdSql.Parameters.AddWithValue("@FehlerTxt", m_FehlerTxt)
                 cmdSql.Parameters("@FehlerTxt").Direction = ParameterDirection.InputOutput
-                Dim c_dt_AuftragDaten As DataTable = SqlConnector.GetData(cmdSql)
+                Dim c_dt_AuftragDaten As DataTable = RegieAuftrag.SqlConnector.GetData(cmdSql)
                 m_rc = UtilInt.NZ(cmdSql.Parameters("@rc").Value)
                 m_FehlerTxt = UtilString.NZ(cmdSql.Parameters("@FehlerTxt").Value)
 
@@ -120,7 +105,7 @@ Partial Public Class EvrovanWarenKorb
 
                     Return c_dt_AuftragDaten
                 Else
-                    EvrovanMsgBox.Show(m_FehlerTxt, ,
+                    EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.ButtonOKOnly,
                               "AttachmentsByStatus - Fehler bei der Verbindung")
                     Return Nothing
                 End If
@@ -146,12 +131,12 @@ Partial Public Class EvrovanWarenKorb
             m_Dateiname = Space(120)
             ' This uses GetSqlCon and ExecuteNonQuery, because only output parameters are read
             ' and no result table.
-            cmdSql.Connection = SqlConnector.GetSqlCon
+            cmdSql.Connection = RegieAuftrag.SqlConnector.GetSqlCon
             cmdSql.CommandTimeout = SqlConnector.GetSqlTimeOut
             cmdSql.CommandType = CommandType.StoredProcedure
             cmdSql.CommandText = "NotebookAbgleich_GetAttachment"
             cmdSql.Parameters.AddWithValue("@Evrovan_ServerNr", m_clsEvrovanWarenKorb.Evrovan_ServerNr)
-            cmdSql.Parameters.AddWithValue("@MDEVersion", Globals.ProgrammVersion)
+            cmdSql.Parameters.AddWithValue("@MDEVersion", App.Globals.ProgrammVersion)
             cmdSql.Parameters.AddWithValue("@Evrovan_Kdnr", m_clsEvrovanWarenKorb.Evrovan_KdNr)
             cmdSql.Parameters.AddWithValue("@MitarbeiterNr", m_clsEvrovanWarenKorb.MitarbeiterNrFld)
             cmdSql.Parameters.AddWithValue("@Benutzer", m_clsEvrovanWarenKorb.Benutzer)
@@ -178,7 +163,7 @@ Partial Public Class EvrovanWarenKorb
             If m_rc = 0 Then
                 Return True
             Else
-                EvrovanMsgBox.Show(m_FehlerTxt, ,
+                EvrovanMsgBox.Show(m_FehlerTxt, EvrovanMsgBoxStyle.ButtonOKOnly,
                               "Fehler beim Attachment laden")
 
                 Return False
@@ -235,24 +220,24 @@ Partial Public Class EvrovanWarenKorb
                 Dim bolArchivieren As Boolean = True
                 ' The question is asked once per DocboxFrage object, and that answer is reused
                 ' for every later document in the same run.
-                If Docbox.DocboxConfig.ArchivierungFrage = Docbox.DocboxConfig.ArchivierungFrageOption.ImmerFragen Then
+                If Docbox.DocboxConfig.ArchivierungFrage = Docbox.DocboxConfig.ArchivierungFrageOption.VorArchivierungFragen Then
                     ' Without a DocboxFrage object nothing is asked, and the document is
                     ' archived.
                     If DocboxFrage IsNot Nothing Then
                         If DocboxFrage.DocboxFrageBereitsGestellt = False Then
                             DocboxFrage.DocboxFrageAntwort = EvrovanMsgBox.Show("Möchten Sie das Dokument '" & UtilString.NZ(DokumentName) & "' archivieren?",
-                                                                             EvrovanMsgBoxStyle.YesNo,
+                                                                             EvrovanMsgBoxStyle.ButtonYesNo,
                                                                              "Archivieren",
                                                                              "Nicht archivieren",
                                                                              "Docbox Bestätigung")
                             DocboxFrage.DocboxFrageBereitsGestellt = True
                         End If
-                        If Not DocboxFrage.DocboxFrageAntwort = EvrovanMsgBoxResult.Yes Then
+                        If Not DocboxFrage.DocboxFrageAntwort = EvrovanMsgBoxResult.EvrovanYes Then
                             '--- nicht archivieren
                             bolArchivieren = False
-                            ProgLog.Anlegen(EvrovanModul.Docbox, String.Format("DOCBOX: Für Dokument '{0}' und Vorgang '{1}' wurde Docbox NICHT archivieren gewählt.",
+                            ProgLog.Anlegen(EvrovanModul.Allgemein, String.Format("DOCBOX: Für Dokument '{0}' und Vorgang '{1}' wurde Docbox NICHT archivieren gewählt.",
                                                                             UtilString.NZ(Datei),
-                                                                            UtilString.NZ(VorgangsNummer)), Wichtigkeit.Fehler)
+                                                                            UtilString.NZ(VorgangsNummer)), Wichtigkeit.kritisch)
                         End If
                     Else
                         Debug.Print("ACHTUNG! Docbox ArchivierungFrage ist deaktiviert, da keine Speicher Referenz übergeben wurde! Document wird immer archiviert wenn Docbox aktiv.")
@@ -292,14 +277,14 @@ Partial Public Class EvrovanWarenKorb
                                                             strAktNummer,
                                                             False) Then
                         '--- archivieren erfolgreich
-                        ProgLog.Anlegen(EvrovanModul.Docbox, String.Format("DOCBOX: Dokument '{0}' für Vorgang '{1}' wurde archiviert.",
+                        ProgLog.Anlegen(EvrovanModul.Allgemein, String.Format("DOCBOX: Dokument '{0}' für Vorgang '{1}' wurde archiviert.",
                                                                         UtilString.NZ(Datei),
-                                                                        UtilString.NZ(VorgangsNummer)), Wichtigkeit.Information)
+                                                                        UtilString.NZ(VorgangsNummer)), Wichtigkeit.unkritisch)
                     Else
                         '--- archivieren fehlgeschlagen
-                        ProgLog.Anlegen(EvrovanModul.Docbox, String.Format("DOCBOX: Dokument '{0}' für Vorgang '{1}' wurde aufgrund von Problemen NICHT archiviert.",
+                        ProgLog.Anlegen(EvrovanModul.Allgemein, String.Format("DOCBOX: Dokument '{0}' für Vorgang '{1}' wurde aufgrund von Problemen NICHT archiviert.",
                                                                         UtilString.NZ(Datei),
-                                                                        UtilString.NZ(VorgangsNummer)), Wichtigkeit.Warnung)
+                                                                        UtilString.NZ(VorgangsNummer)), Wichtigkeit.kritisch)
                     End If
                 End If
             End If
@@ -359,7 +344,7 @@ Partial Public Class EvrovanWarenKorb
         Public Function AlteDokumenteEmpfangen(Optional BestimmteAuftragGUID As String = "") As Boolean
             '->  neue Dokumente abholen
 
-            m_AttachmentTyp = WebService.TelbeNia.NotebookAbgleich.AttachmentTyp.Undefined
+            m_AttachmentTyp = WebService.TelbeNia.NotebookAbgleich.AttachmentTyp.Alle
             ' Offen asks for attachments marked ABA_versendet and Verarbeitet asks for
             ' ABA_gedruckt. Any other value leaves AttachmentStatus as it was.
             If m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.Offen Then ' Vor Ort Auftrag
@@ -390,10 +375,10 @@ Partial Public Class EvrovanWarenKorb
 
                 Try
 
-                    ProgLog.Anlegen(EvrovanModul.Kalender, "Alte Dokumente vorhanden: " & UtilInt.NZ(c_dt_Attachment.Rows.Count, 0), Wichtigkeit.Information)
+                    ProgLog.Anlegen(EvrovanModul.Terminplaner, "Alte Dokumente vorhanden: " & UtilInt.NZ(c_dt_Attachment.Rows.Count, 0), Wichtigkeit.unkritisch)
 
                     EvrovanMsgBox.Show("Dokumente, von bereits verarbeiteten Vorgängen, werden jetzt geladen. Je nach Größe kann dieser Vorgang mehrere Minuten benötigen",
-                                    EvrovanMsgBoxStyle.Information, "OK", "", "AlteDoks", "SpeichernMeldung", "Dokumente vom QUATERO Webservice")
+                                    EvrovanMsgBoxStyle.PictureInformation, "OK", "", "AlteDoks", "SpeichernMeldung", "Dokumente vom QUATERO Webservice")
 
 
                     strVerzeichnisVomKunden = AllgemeineFunktionen.GetÜbertragungsVerzeichnis(AllgemeineFunktionen.VerzeichnisSicht.VomServer)
@@ -403,7 +388,7 @@ Partial Public Class EvrovanWarenKorb
                     ' demand.
                     If Not FileIO.FileSystem.DirectoryExists(strVerzeichnisVomClient) Then
                         FileIO.FileSystem.CreateDirectory(strVerzeichnisVomClient)
-                        ProgLog.Anlegen(EvrovanModul.Kalender, "Alte Dokumente - VomClientPfad anlegen " & strVerzeichnisVomClient, Wichtigkeit.Information)
+                        ProgLog.Anlegen(EvrovanModul.Terminplaner, "Alte Dokumente - VomClientPfad anlegen " & strVerzeichnisVomClient, Wichtigkeit.unkritisch)
                     End If
 
                     strVerzDoksVomKunden = UtilString.MakeDirNameWithBackSlash(UtilString.MakeDirNameWithBackSlash(strVerzeichnisVomKunden) & "Doks")
@@ -411,7 +396,7 @@ Partial Public Class EvrovanWarenKorb
 
                     If Not FileIO.FileSystem.DirectoryExists(strVerzDoksVomClient) Then
                         FileIO.FileSystem.CreateDirectory(strVerzDoksVomClient)
-                        ProgLog.Anlegen(EvrovanModul.Kalender, "Alte Dokumente - VerzVorgangPfad anlegen " & strVerzDoksVomClient, Wichtigkeit.Information)
+                        ProgLog.Anlegen(EvrovanModul.Terminplaner, "Alte Dokumente - VerzVorgangPfad anlegen " & strVerzDoksVomClient, Wichtigkeit.unkritisch)
                     End If
 
                     ' The same path is sent to the procedure as @Directory and is later read
@@ -435,7 +420,7 @@ Partial Public Class EvrovanWarenKorb
                             Else
                                 ' ABA PDFs of other orders are skipped when received ABAs are
                                 ' printed automatically.
-                                If m_AttachmentTyp = WebService.TelbeNia.NotebookAbgleich.AttachmentTyp.ABA_PDF_Kunde Or m_AttachmentTyp = WebService.TelbeNia.NotebookAbgleich.AttachmentTyp.ABA_PDF_Client Then
+                                If m_AttachmentTyp = WebService.TelbeNia.NotebookAbgleich.AttachmentTyp.PDF Or m_AttachmentTyp = WebService.TelbeNia.NotebookAbgleich.AttachmentTyp.ABA_PDF_Client Then
                                     bolDoksVorhanden = False
                                 End If
                             End If
@@ -455,7 +440,7 @@ Partial Public Class EvrovanWarenKorb
                             clsTermin.MitMeldungen = False
                             If clsTermin.Lesen(CStr(c_dr_Attachment("AuftragsGUID"))) Then
                                 strVorgangDokVomClient = CStr(UtilString.MakeDirNameWithBackSlash(m_EmpfangsVerzeichnis) & c_dr_Attachment("Dateiname"))
-                                ProgLog.Anlegen(EvrovanModul.Kalender, "Alte Dokumente - Datei ablegen: " & strVorgangDokVomClient, Wichtigkeit.Information)
+                                ProgLog.Anlegen(EvrovanModul.Terminplaner, "Alte Dokumente - Datei ablegen: " & strVorgangDokVomClient, Wichtigkeit.unkritisch)
                                 GetAttachment()
                                 ' This must be set before AttachmentsAblegen, because the
                                 ' target folder, the file name suffix and RegieNr are all
@@ -463,14 +448,14 @@ Partial Public Class EvrovanWarenKorb
                                 VorgangsNummer = clsTermin.Nummer
                                 ' Only ABA_PDF_Kunde is passed as printable, so ABA_PDF_Client
                                 ' is filed but never printed.
-                                AttachmentsAblegen((m_AttachmentTyp = WebService.TelbeNia.NotebookAbgleich.AttachmentTyp.ABA_PDF_Kunde), CStr(c_dr_Attachment("AuftragsGUID")), BestimmteAuftragGUID)
+                                AttachmentsAblegen((m_AttachmentTyp = WebService.TelbeNia.NotebookAbgleich.AttachmentTyp.PDF), CStr(c_dr_Attachment("AuftragsGUID")), BestimmteAuftragGUID)
                             End If
                         End If
                     Next
 
                 Catch ex As Exception
                     MsgBox(ex.ToString)
-                    ProgLog.Anlegen(EvrovanModul.Kalender, "Dokumente: exception ausgelöst", Wichtigkeit.Fehler)
+                    ProgLog.Anlegen(EvrovanModul.Terminplaner, "Dokumente: exception ausgelöst", Wichtigkeit.kritisch)
                 End Try
 
             End If
@@ -494,7 +479,7 @@ Partial Public Class EvrovanWarenKorb
                 Dim strNameOhneEndung As String
                 Dim blnOverwriteDokument As Boolean
 
-                ProgLog.Anlegen(EvrovanModul.Kalender, "Empfange Dokumente: " & UtilString.NZ(m_Dateiname), Wichtigkeit.Information)
+                ProgLog.Anlegen(EvrovanModul.Terminplaner, "Empfange Dokumente: " & UtilString.NZ(m_Dateiname), Wichtigkeit.unkritisch)
 
                 ' The extension is taken as the last four characters, so it holds only for
                 ' three-letter extensions such as ".pdf". For example, "Bericht.pdf" with
@@ -510,18 +495,18 @@ Partial Public Class EvrovanWarenKorb
                 If FileIO.FileSystem.FileExists(m_SpeichernUnter) Then
                     blnOverwriteDokument = True
                     FileIO.FileSystem.DeleteFile(m_SpeichernUnter)
-                    ProgLog.Anlegen(EvrovanModul.Kalender, "Dokumente vorhanden, wird gelöscht: " & UtilString.NZ(m_SpeichernUnter), Wichtigkeit.Information)
+                    ProgLog.Anlegen(EvrovanModul.Terminplaner, "Dokumente vorhanden, wird gelöscht: " & UtilString.NZ(m_SpeichernUnter), Wichtigkeit.unkritisch)
                 End If
 
                 ' m_EmpfangsVerzeichnis is joined to the file name without a separator, so it
                 ' must already end with a backslash.
                 If FileIO.FileSystem.FileExists(m_EmpfangsVerzeichnis & m_Dateiname) Then
-                    ProgLog.Anlegen(EvrovanModul.Kalender, "Empfangenes Dokumente ablegen: " & UtilString.NZ(m_EmpfangsVerzeichnis & m_Dateiname & "==>" & m_SpeichernUnter), Wichtigkeit.Information)
+                    ProgLog.Anlegen(EvrovanModul.Terminplaner, "Empfangenes Dokumente ablegen: " & UtilString.NZ(m_EmpfangsVerzeichnis & m_Dateiname & "==>" & m_SpeichernUnter), Wichtigkeit.unkritisch)
                     FileSystem.FileCopy(m_EmpfangsVerzeichnis & m_Dateiname, m_SpeichernUnter)
                     If FileIO.FileSystem.FileExists(m_SpeichernUnter) Then
-                        ProgLog.Anlegen(EvrovanModul.Kalender, "Empfangenes Dokumente wurde abgelegt: " & UtilString.NZ(m_SpeichernUnter), Wichtigkeit.Information)
+                        ProgLog.Anlegen(EvrovanModul.Terminplaner, "Empfangenes Dokumente wurde abgelegt: " & UtilString.NZ(m_SpeichernUnter), Wichtigkeit.unkritisch)
                     Else
-                        ProgLog.Anlegen(EvrovanModul.Kalender, "Fehler: Empfangenes Dokumente nicht abgelegt: " & UtilString.NZ(m_SpeichernUnter), Wichtigkeit.Fehler)
+                        ProgLog.Anlegen(EvrovanModul.Terminplaner, "Fehler: Empfangenes Dokumente nicht abgelegt: " & UtilString.NZ(m_SpeichernUnter), Wichtigkeit.kritisch)
                     End If
 
                     ' True is returned once the source file existed, even if the copy check
@@ -533,12 +518,12 @@ Partial Public Class EvrovanWarenKorb
                     ' archived in Docbox a second time.
                     If blnOverwriteDokument = False Then DokumentInDocboxArchivieren(m_Dateiname, m_SpeichernUnter)   'nicht nochmal archiviern (SRM-739)
                 Else
-                    ProgLog.Anlegen(EvrovanModul.Kalender, "Empfangenes Dokumente nicht gefunden: " & UtilString.NZ(m_EmpfangsVerzeichnis & m_Dateiname), Wichtigkeit.Fehler)
+                    ProgLog.Anlegen(EvrovanModul.Terminplaner, "Empfangenes Dokumente nicht gefunden: " & UtilString.NZ(m_EmpfangsVerzeichnis & m_Dateiname), Wichtigkeit.kritisch)
                 End If
 
                 ' This runs whether or not the received file was found, so the attachment
                 ' leaves the status it was listed under even when nothing was filed.
-                AttachmentStatus = WebService.TelbeNia.NotebookAbgleich.AttachmentStatusTyp.Dokument_eingebucht
+                AttachmentStatus = WebService.TelbeNia.NotebookAbgleich.AttachmentStatusTyp.geladen
 
                 SetAttachmentStatus()
 
@@ -563,7 +548,7 @@ Partial Public Class EvrovanWarenKorb
                                 Catch ex As Exception
                                     ' A printing error is shown but does not change the return
                                     ' value.
-                                    EvrovanMsgBox.Show("Fehler beim Druck des PDF: " & ex.ToString, EvrovanMsgBoxStyle.OkOnly)
+                                    EvrovanMsgBox.Show("Fehler beim Druck des PDF: " & ex.ToString, EvrovanMsgBoxStyle.ButtonOKOnly)
                                 End Try
                             End If
                         End If
@@ -571,7 +556,7 @@ Partial Public Class EvrovanWarenKorb
                 End If
 
             Catch ex As Exception
-                ProgLog.Anlegen(EvrovanModul.Kalender, "Fehler bei Attachemnt empfang: " & UtilString.NZ(m_Dateiname), Wichtigkeit.Fehler)
+                ProgLog.Anlegen(EvrovanModul.Terminplaner, "Fehler bei Attachemnt empfang: " & UtilString.NZ(m_Dateiname), Wichtigkeit.kritisch)
                 AttachmentsAblegen = False
             End Try
         End Function

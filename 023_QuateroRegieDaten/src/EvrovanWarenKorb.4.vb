@@ -129,7 +129,7 @@ Partial Public Class EvrovanWarenKorb
                     If (FileIO.FileSystem.FileExists(strKonfig_lokaleDatei)) Then
                         FileIO.FileSystem.DeleteFile(strKonfig_lokaleDatei)
                         If (FileIO.FileSystem.FileExists(strKonfig_lokaleDatei)) Then
-                            EvrovanMsgBox.Show("Die lokale Datei: " & strKonfig_lokaleDatei & " konnte nicht gelöscht werden. Bitte versuchen Sie diese manuel zu löschen und starten Sie die Übertragung erneut", EvrovanMsgBoxStyle.Critical)
+                            EvrovanMsgBox.Show("Die lokale Datei: " & strKonfig_lokaleDatei & " konnte nicht gelöscht werden. Bitte versuchen Sie diese manuel zu löschen und starten Sie die Übertragung erneut", EvrovanMsgBoxStyle.PictureCritical)
                             blnReturn = False
                             Exit Try
                         End If
@@ -142,7 +142,7 @@ Partial Public Class EvrovanWarenKorb
                     With m_clsStammdaten
                         .Bezeichnung = "iPadConfig"
                         .strStammZipDateiName = strKonfig_ServerDatei
-                        .PackTyp = NotebookAbgleich.PackTyp.Komprimiert
+                        .PackTyp = NotebookAbgleich.PackTyp.Zip
                         .SendeStammDaten(0, "Konfiguration")
                     End With
 
@@ -289,7 +289,7 @@ Partial Public Class EvrovanWarenKorb
                             End If
                         Next
                     Else
-                        EvrovanMsgBox.Show("GeräteKonfigurationSchreiben: Es wurden keine Gerätedaten gefunden", EvrovanMsgBoxStyle.Information)
+                        EvrovanMsgBox.Show("GeräteKonfigurationSchreiben: Es wurden keine Gerätedaten gefunden", EvrovanMsgBoxStyle.PictureInformation)
                     End If
                 Catch ex As Exception
                     MsgBox("GeräteKonfigurationSchreiben: AnzGeräte: " & xmlConfigKopf.Geraet.Count.ToString)
@@ -327,7 +327,7 @@ Partial Public Class EvrovanWarenKorb
                         If (.EmpfangeStammDaten() AndAlso Not UtilString.IsStringLeer(.strStammZipDateiName)) Then
                             ' Only Gz and Zip packing are unpacked here. Any other PackTyp
                             ' expects the XML to be usable as received.
-                            If (.PackTyp = NotebookAbgleich.PackTyp.GzComprimiert OrElse .PackTyp = NotebookAbgleich.PackTyp.ZipKomprimiert) Then
+                            If (.PackTyp = NotebookAbgleich.PackTyp.Zip OrElse .PackTyp = NotebookAbgleich.PackTyp.Zip) Then
                                 UtilDienst.DateiEntpacken(strÜbertragungsVerzeichnis & .strStammZipDateiName, "")
                             End If
                         Else

@@ -70,7 +70,7 @@ Partial Public Class EvrovanWarenKorb
 							' is not set in this method. For other pack types the received
 							' file must already be Adressen.xml for the check below to
 							' succeed.
-							If (m_clsStammdaten.PackTyp = Quatero.WebService.TelbeNia.NotebookAbgleich.PackTyp.pack7z OrElse m_clsStammdaten.PackTyp = Quatero.WebService.TelbeNia.NotebookAbgleich.PackTyp.pack7zP) Then
+							If (m_clsStammdaten.PackTyp = Quatero.WebService.TelbeNia.NotebookAbgleich.PackTyp.SevenZip OrElse m_clsStammdaten.PackTyp = Quatero.WebService.TelbeNia.NotebookAbgleich.PackTyp.SevenZip) Then
 								'Die *.zip Datei wird entpackt
 								UtilDienst.DateiEntpacken(tmpServerAuftragDir & m_clsStammdaten.strStammZipDateiName, "")
 							End If
@@ -81,7 +81,7 @@ Partial Public Class EvrovanWarenKorb
 
 									' Only group 1 is cleared, matching the Gruppe=1 lookup
 									' and update below.
-									SqlConnector.RunSql("Delete from Adressen WHERE GRUPPE=" & 1)
+									RegieAuftrag.SqlConnector.RunSql("Delete from Adressen WHERE GRUPPE=" & 1)
 
 								End If
 
@@ -101,7 +101,7 @@ Partial Public Class EvrovanWarenKorb
 										' Quotes in AdressNr are doubled to keep the SQL
 										' literal intact. A number not yet present in group 1
 										' is inserted, otherwise the existing row is updated.
-										If UtilInt.NumLeer(SqlConnector.DLookUp("Nummer", "Adressen", "Nummer='" & Replace(UtilString.NZ(xmlAdresse.AdressNr), "'", "''") & "' AND Gruppe=" & 1)) = True Then
+										If UtilInt.NumLeer(RegieAuftrag.SqlConnector.DLookUp("Nummer", "Adressen", "Nummer='" & Replace(UtilString.NZ(xmlAdresse.AdressNr), "'", "''") & "' AND Gruppe=" & 1)) = True Then
 
 											'Adresse Anlegen
 											Dim sqlShortInsert As SqlShortInsert = New SqlShortInsert("Adressen")
@@ -118,7 +118,7 @@ Partial Public Class EvrovanWarenKorb
 									Next
 								End If
 
-								EvrovanMsgBox.Show(intNeuerSatz.ToString & " Adressdaten wurden verarbeitet - Auftragserfassung bitte neu starten", EvrovanMsgBoxStyle.Information)
+								EvrovanMsgBox.Show(intNeuerSatz.ToString & " Adressdaten wurden verarbeitet - Auftragserfassung bitte neu starten", EvrovanMsgBoxStyle.PictureInformation)
 
 								' Also True when LoadFromFile returned Nothing, with a count
 								' of 0.
@@ -163,7 +163,7 @@ Partial Public Class EvrovanWarenKorb
 
 				Try
 
-					Dim tblAdressen1 As DataTable = SqlConnector.GetData("SELECT * FROM Adressen_Mobile_View WHERE PDA_Nummer=" & m_Geräte_Nummer)
+					Dim tblAdressen1 As DataTable = RegieAuftrag.SqlConnector.GetData("SELECT * FROM Adressen_Mobile_View WHERE PDA_Nummer=" & m_Geräte_Nummer)
 
 					Dim intNeueSätze As Integer = 0
 
@@ -299,8 +299,8 @@ Partial Public Class EvrovanWarenKorb
 					' Without a target path the settings dialog is opened and reloaded, but
 					' the transfer is not retried; the caller gets False.
 					If (UtilString.IsStringLeer(strDatei) = True) Then
-						EvrovanMsgBox.Show("Es wurde noch kein Datenpfad und Dateiname für die Logodatei festgelegt. Bitte die Einstellungen vornehmen und übetragen wiederholen", EvrovanMsgBoxStyle.Information)
-						VorgabeApp.OpenVorgabewerte(11, "quatero Webservice", True, Nothing, VorgabeBaumConfigFile.Notebook)
+						EvrovanMsgBox.Show("Es wurde noch kein Datenpfad und Dateiname für die Logodatei festgelegt. Bitte die Einstellungen vornehmen und übetragen wiederholen", EvrovanMsgBoxStyle.PictureInformation)
+						VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Adds, "quatero Webservice", True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigOnlineaufträge)
 						globalVorgabenNachlesen()
 
 						bolVerlaufsOK = False
@@ -314,7 +314,7 @@ Partial Public Class EvrovanWarenKorb
 					End If
 
 					m_clsStammdaten.EmpfangsVerzeichnis = GetÜbertragungsVerzeichnis(AllgemeineFunktionen.VerzeichnisSicht.VomServer)
-					m_clsStammdaten.PackTyp = Quatero.WebService.TelbeNia.NotebookAbgleich.PackTyp.packNoPack
+					m_clsStammdaten.PackTyp = Quatero.WebService.TelbeNia.NotebookAbgleich.PackTyp.ungepackt
 					m_clsStammdaten.StammdatenTyp = Quatero.WebService.TelbeNia.NotebookAbgleich.StammdatenTyp.Logo
 					m_clsStammdaten.strStammZipDateiName = "Logo.png"
 					Dim strQuelle As String = GetÜbertragungsVerzeichnis(AllgemeineFunktionen.VerzeichnisSicht.VomServer) & "Logo.png"
@@ -372,7 +372,7 @@ Partial Public Class EvrovanWarenKorb
 						FileIO.FileSystem.CopyFile(strQuelle, strZiel)
 
 						m_clsStammdaten.strStammZipDateiName = GetÜbertragungsVerzeichnis(AllgemeineFunktionen.VerzeichnisSicht.VomServer) & "Logo.png"
-						m_clsStammdaten.PackTyp = Quatero.WebService.TelbeNia.NotebookAbgleich.PackTyp.packNoPack
+						m_clsStammdaten.PackTyp = Quatero.WebService.TelbeNia.NotebookAbgleich.PackTyp.ungepackt
 						m_clsStammdaten.StammdatenTyp = Quatero.WebService.TelbeNia.NotebookAbgleich.StammdatenTyp.Logo
 
 						m_clsStammdaten.Bezeichnung = "Logo"
@@ -405,8 +405,8 @@ Partial Public Class EvrovanWarenKorb
 
 					Dim strDatei As String = UtilString.NZ(globalVorgaben.Warenkorb_AGBDatei)
 					If (UtilString.IsStringLeer(strDatei) = True) Then
-						EvrovanMsgBox.Show("Es wurde noch kein Datenpfad und Dateiname für die AGBdatei festgelegt. Bitte die Einstellungen vornehmen und übetragen wiederholen", EvrovanMsgBoxStyle.Information)
-						VorgabeApp.OpenVorgabewerte(11, "quatero Webservice", True, Nothing, VorgabeBaumConfigFile.Notebook)
+						EvrovanMsgBox.Show("Es wurde noch kein Datenpfad und Dateiname für die AGBdatei festgelegt. Bitte die Einstellungen vornehmen und übetragen wiederholen", EvrovanMsgBoxStyle.PictureInformation)
+						VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Adds, "quatero Webservice", True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigOnlineaufträge)
 						globalVorgabenNachlesen()
 
 						bolVerlaufsOK = False
@@ -420,7 +420,7 @@ Partial Public Class EvrovanWarenKorb
 					End If
 
 					m_clsStammdaten.EmpfangsVerzeichnis = GetÜbertragungsVerzeichnis(AllgemeineFunktionen.VerzeichnisSicht.VomServer)
-					m_clsStammdaten.PackTyp = Quatero.WebService.TelbeNia.NotebookAbgleich.PackTyp.packNoPack
+					m_clsStammdaten.PackTyp = Quatero.WebService.TelbeNia.NotebookAbgleich.PackTyp.ungepackt
 					m_clsStammdaten.StammdatenTyp = Quatero.WebService.TelbeNia.NotebookAbgleich.StammdatenTyp.AGB
 					m_clsStammdaten.strStammZipDateiName = "AGB.pdf"
 					Dim strQuelle As String = GetÜbertragungsVerzeichnis(AllgemeineFunktionen.VerzeichnisSicht.VomServer) & "AGB.pdf"
@@ -476,7 +476,7 @@ Partial Public Class EvrovanWarenKorb
 						FileIO.FileSystem.CopyFile(strQuelle, strZiel)
 
 						m_clsStammdaten.strStammZipDateiName = GetÜbertragungsVerzeichnis(AllgemeineFunktionen.VerzeichnisSicht.VomServer) & "AGB.pdf"
-						m_clsStammdaten.PackTyp = Quatero.WebService.TelbeNia.NotebookAbgleich.PackTyp.packNoPack
+						m_clsStammdaten.PackTyp = Quatero.WebService.TelbeNia.NotebookAbgleich.PackTyp.ungepackt
 						m_clsStammdaten.StammdatenTyp = Quatero.WebService.TelbeNia.NotebookAbgleich.StammdatenTyp.AGB
 
 						m_clsStammdaten.Bezeichnung = "AGBS"
@@ -550,7 +550,7 @@ Partial Public Class EvrovanWarenKorb
 
 						If (UtilString.IsStringLeer(m_clsStammdaten.strStammZipDateiName) = False) Then
 
-							If (m_clsStammdaten.PackTyp = Quatero.WebService.TelbeNia.NotebookAbgleich.PackTyp.pack7z OrElse m_clsStammdaten.PackTyp = Quatero.WebService.TelbeNia.NotebookAbgleich.PackTyp.pack7zP) Then
+							If (m_clsStammdaten.PackTyp = Quatero.WebService.TelbeNia.NotebookAbgleich.PackTyp.SevenZip OrElse m_clsStammdaten.PackTyp = Quatero.WebService.TelbeNia.NotebookAbgleich.PackTyp.SevenZip) Then
 								'Die *.zip Datei wird entpackt
 								UtilDienst.DateiEntpacken(tmpServerAuftragDir & m_clsStammdaten.strStammZipDateiName, "")
 							End If
@@ -559,7 +559,7 @@ Partial Public Class EvrovanWarenKorb
 
 								If (globalVorgaben.WEB_ABA_Note_TexteLöschen = True) Then
 
-									SqlConnector.RunSql("Delete from Textbausteine")
+									RegieAuftrag.SqlConnector.RunSql("Delete from Textbausteine")
 
 								End If
 
@@ -576,7 +576,7 @@ Partial Public Class EvrovanWarenKorb
 									' always fully replaced. The setting-dependent delete
 									' above matters only when LoadFromFile returns Nothing,
 									' which leaves the table empty.
-									SqlConnector.RunSql("DELETE FROM Textbausteine")
+									RegieAuftrag.SqlConnector.RunSql("DELETE FROM Textbausteine")
 
 									For Each xmlText As Quatero.WebService.TelbeNia.EvrovanPadXML.TextbausteinTyp In xmlTexte2.Textbaustein
 
@@ -632,7 +632,7 @@ Partial Public Class EvrovanWarenKorb
 
 					clsMobileGeräteDaten = New MobileGeräteDaten
 
-					Dim tblTexte1 As DataTable = SqlConnector.GetData("SELECT * FROM Textbausteine_Mobile_View")
+					Dim tblTexte1 As DataTable = RegieAuftrag.SqlConnector.GetData("SELECT * FROM Textbausteine_Mobile_View")
 
 					Dim intNeueSätze As Integer = 0
 

@@ -19,19 +19,19 @@ Partial Public Class EvrovanWarenKorb
 
                 ' Records whose start or end is not after the year 2000 are not booked, which
                 ' keeps unset dates out.
-                If NZ(Zeiten.Von).Year > 2000 AndAlso NZ(Zeiten.Bis).Year > 2000 Then
-                    If Zeiten.Typ = Quatero.WebService.TelbeNia.WarenkorbXML.ArbeitszeitTyp.Arbeitszeit Then
+                If UtilDate.NZ(Zeiten.Von).Year > 2000 AndAlso UtilDate.NZ(Zeiten.Bis).Year > 2000 Then
+                    If Zeiten.Typ = Quatero.WebService.TelbeNia.WarenkorbXML.ArbeitszeitTyp.Arbeit Then
                         'Arbeitszeit
                         Pause = 0
                         ' Work time keeps its full span with no break subtracted. For example,
                         ' 08:00 to 10:30 is 150 minutes, which gives 2.5 hours.
-                        Dauer = NZ(DateAndTime.DateDiff(DateInterval.Minute, NZ(Zeiten.Von), NZ(Zeiten.Bis))) / 60
+                        Dauer = NZ(DateAndTime.DateDiff(DateInterval.Minute, UtilDate.NZ(Zeiten.Von), UtilDate.NZ(Zeiten.Bis))) / 60
                     Else
                         'Pausenzeit abziehen
                         Pause = NZ(Zeiten.Pause, 0) / 60
                         ' Other types subtract the recorded break. For example, 150 minutes with a
                         ' 30 minute break gives 2.5 - 0.5 = 2.0 hours.
-                        Dauer = NZ(DateAndTime.DateDiff(DateInterval.Minute, NZ(Zeiten.Von), NZ(Zeiten.Bis))) / 60 - Pause
+                        Dauer = NZ(DateAndTime.DateDiff(DateInterval.Minute, UtilDate.NZ(Zeiten.Von), UtilDate.NZ(Zeiten.Bis))) / 60 - Pause
                     End If
 
                     Menge = 1
@@ -53,7 +53,7 @@ Partial Public Class EvrovanWarenKorb
 
         Private Sub MobileZeitenBuchen(ByVal VorgangsNummer As String, clsPositionsDaten As RegiePositionen, Zeiten As Stunden, NurAktuellenSatzBuchen As Boolean)
             Try
-                Dim Vorgaben As Quatero.Basis.Vorgaben.Vorgaben = VorgabenVerwalten.globalVorgaben
+                Dim Vorgaben As Quatero.RegieDaten.Vorgaben = VorgabenVerwalten.globalVorgaben
                 ' Nothing is booked unless the mobile hour booking setting is on.
                 If Vorgaben.WEB_ABA_MobileStundenBuchen Then
                     Dim clsRegieDaten As New RegieAuftrag(VorgangsNummer)
@@ -118,7 +118,7 @@ Partial Public Class EvrovanWarenKorb
                 ' When the setting asks for hours, minutes are converted here, so 90 minutes
                 ' becomes 1.5. Stueck then holds hours, and the rates further down must use the
                 ' matching unit.
-                If NZ(VorgabenVerwalten.globalVorgaben().Web_ABA_ZeitenInStunden, 0) And Not NumLeer(ZeitinMinuten) Then
+                If NZ(VorgabenVerwalten.globalVorgaben().Web_ABA_ZeitenInStunden, 0) And Not UtilDouble.NumLeer(ZeitinMinuten) Then
                     ZeitinMinuten = NZ(ZeitinMinuten, 0) / 60
                 End If
 
@@ -167,8 +167,8 @@ Partial Public Class EvrovanWarenKorb
                 ' Text2 always becomes the time text, replacing the article's second text.
                 clsPositionsDaten.Positionen.Text2 = Left(NZ(ZeitAlsText), 40)
 
-                If Not NumLeer(clsPositionsDaten.Positionen.Vk1) AndAlso
-                    Not NumLeer(clsPositionsDaten.Positionen.Ek) Then
+                If Not UtilDouble.NumLeer(clsPositionsDaten.Positionen.Vk1) AndAlso
+                    Not UtilDouble.NumLeer(clsPositionsDaten.Positionen.Ek) Then
                     ' Multi is the ratio of purchase to sales price. For example, Ek 30 and Vk1 60
                     ' give 0.5. It is only set when both prices are non-empty, so a zero Vk1 never
                     ' reaches the division.
@@ -239,7 +239,7 @@ Partial Public Class EvrovanWarenKorb
                         clsStunden.Typ = NZ(Arbeitszeiten.ZeitTyp)
                         If NZ(clsStunden.Typ) = Quatero.WebService.TelbeNia.WarenkorbXML.ArbeitszeitTyp.Anfahrt Then
                             clsStunden.Bemerkung = "Anfahrtszeit"
-                        ElseIf NZ(clsStunden.Typ) = Quatero.WebService.TelbeNia.WarenkorbXML.ArbeitszeitTyp.Arbeitszeit Then
+                        ElseIf NZ(clsStunden.Typ) = Quatero.WebService.TelbeNia.WarenkorbXML.ArbeitszeitTyp.Arbeit Then
                             clsStunden.Bemerkung = "Arbeitszeit"
                         ElseIf NZ(clsStunden.Typ) = Quatero.WebService.TelbeNia.WarenkorbXML.ArbeitszeitTyp.Pause Then
                             clsStunden.Bemerkung = "Pausenzeit"
@@ -287,14 +287,14 @@ Partial Public Class EvrovanWarenKorb
                     clsStunden.LfdNr_Termin = AuftragsDaten.AktuelleTerminNr
                     If clsStunden.First() Then
                         Do
-                            If IsDate(clsStunden.Von) AndAlso NZ(clsStunden.Von).Year > 2000 AndAlso NZ(clsStunden.Bis).Year > 2000 Then
+                            If IsDate(clsStunden.Von) AndAlso UtilDate.NZ(clsStunden.Von).Year > 2000 AndAlso UtilDate.NZ(clsStunden.Bis).Year > 2000 Then
 
                                 ZeileText = NZ(FormatDateTime(clsStunden.Von, DateFormat.ShortDate)) & " " & NZ(FormatDateTime(clsStunden.Von, DateFormat.ShortTime)) & "-" & NZ(FormatDateTime(clsStunden.Bis, DateFormat.ShortTime))
                                 If clsStunden.Typ = Quatero.WebService.TelbeNia.WarenkorbXML.ArbeitszeitTyp.Anfahrt Then
                                     StundenPosSchreiben(NZ(VorgabenVerwalten.globalVorgaben().Web_ABA_HKZ_Anfahrt), NZ(VorgabenVerwalten.globalVorgaben().Web_ABA_Bestellnr_Anfahrt), clsStunden.Dauer, ZeileText, clsPositionsDaten, clsStunden.Monteur, False)
                                 End If
 
-                                If clsStunden.Typ = Quatero.WebService.TelbeNia.WarenkorbXML.ArbeitszeitTyp.Arbeitszeit Then
+                                If clsStunden.Typ = Quatero.WebService.TelbeNia.WarenkorbXML.ArbeitszeitTyp.Arbeit Then
                                     ' Work lines get the duration less the break. For example, 150
                                     ' minutes with a 30 minute break gives 120.
                                     StundenPosSchreiben(NZ(VorgabenVerwalten.globalVorgaben().Web_ABA_HKZ_Arbeit), NZ(VorgabenVerwalten.globalVorgaben().Web_ABA_Bestellnr_Arbeit), clsStunden.Dauer - clsStunden.Pause, ZeileText, clsPositionsDaten, clsStunden.Monteur, True)
@@ -325,7 +325,7 @@ Partial Public Class EvrovanWarenKorb
             Try
                 ' Hours are only sent back for mobile orders, and only when an order number
                 ' exists.
-                If m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.Mobil Then
+                If m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.IPad Then
                     If Not IsStringLeer(clsRegieDaten.Auftrag.Nummer) Then
                         Dim clsStunden As New Stunden
                         Dim DtStunden As New DataTable
@@ -385,19 +385,19 @@ Partial Public Class EvrovanWarenKorb
             ' Article data comes either by ident or by HKZ with order number, and each needs its
             ' keys to be non-empty.
             If Me.m_ArtikelAbgleichÜberIdent Then
-                If NumLeer(clsPositionsDaten.Positionen.ArtikelIdent) = False Then
+                If UtilDouble.NumLeer(clsPositionsDaten.Positionen.ArtikelIdent) = False Then
                     clsPositionsDaten.Positionen.ArtikelDatenInSatzSchreiben(clsPositionsDaten.Positionen.ArtikelIdent)
                 End If
             Else
 
                 If Not IsStringLeer(clsPositionsDaten.Positionen.BestellNummer) AndAlso Not IsStringLeer(clsPositionsDaten.Positionen.HKZ) Then
-                    clsPositionsDaten.Positionen.ArtikelDatenInSatzSchreiben(, clsPositionsDaten.Positionen.HKZ, clsPositionsDaten.Positionen.BestellNummer)
+                    clsPositionsDaten.Positionen.ArtikelDatenInSatzSchreiben(0, clsPositionsDaten.Positionen.HKZ, clsPositionsDaten.Positionen.BestellNummer)
                 End If
 
             End If
 
             ' The basket net price is used only when no purchase price came from the article.
-            If NumLeer(clsPositionsDaten.Positionen.Ek) Then
+            If UtilDouble.NumLeer(clsPositionsDaten.Positionen.Ek) Then
                 If WarenPos.NettoPreisSpecified Then
                     clsPositionsDaten.Positionen.Ek = NZ(WarenPos.NettoPreis)
                 End If

@@ -42,21 +42,21 @@ Partial Public Class EvrovanWarenKorb
 
                         End If
 
-                        If m_Standort = NotebookAbgleich.AuftragsTyp.Büro Then
+                        If m_Standort = NotebookAbgleich.AuftragsTyp.Buero Then
                             PositionenDatenFürBüro(clsPositionsDaten, objPos)
                         Else
                             PositionenDatenFürNotebook(clsPositionsDaten, objPos)
                         End If
-                        AllgemeineFunktionen.LogSchreiben(UtilString.NZ(clsPositionsDaten.Positionen.KopfNummer) & ": HKZ:" & UtilString.NZ(objPos.HKZ) & ": Best:" & UtilString.NZ(UtilString.Left(UtilString.NZ(objPos.ArtikelNr), 15)) & ": ID:" & UtilString.NZ(objPos.ArtikelID), Basis.ProgLog.Wichtigkeit.Mittel)
+                        AllgemeineFunktionen.LogSchreiben(UtilString.NZ(clsPositionsDaten.Positionen.KopfNummer) & ": HKZ:" & UtilString.NZ(objPos.HKZ) & ": Best:" & UtilString.NZ(UtilString.Left(UtilString.NZ(objPos.ArtikelNr), 15)) & ": ID:" & UtilString.NZ(objPos.ArtikelID), Basis.ProgLog.Wichtigkeit.kritisch)
                         ' Without ArtikelArtSpecified, Kennziffer keeps whatever value it had
                         ' before this point.
                         If objPos.ArtikelArtSpecified Then
                             Select Case objPos.ArtikelArt
-                                Case WarenkorbXML.ArtikelArtTyp.LP_Artikel
+                                Case WarenkorbXML.ArtikelArtTyp.Material
                                     clsPositionsDaten.Positionen.Kennziffer = "LP"
-                                Case WarenkorbXML.ArtikelArtTyp.AP_Artikel
+                                Case WarenkorbXML.ArtikelArtTyp.Lohn
                                     clsPositionsDaten.Positionen.Kennziffer = "AP"
-                                Case WarenkorbXML.ArtikelArtTyp.Freie_Eingabe
+                                Case WarenkorbXML.ArtikelArtTyp.manuell
                                     ManuellenArtikelHKZZuweisen(objPos, clsPositionsDaten.Positionen.KalkulationsArt)
                             End Select
                         End If
@@ -101,7 +101,7 @@ Partial Public Class EvrovanWarenKorb
                 clsRegieDaten.Auftrag.ArbeitsauftragBemerkung = UtilString.NZ(m_Warenkorb.ZusatzText).Replace(vbLf, vbCrLf)
                 clsRegieDaten.ABATerminDaten.ArbeitsauftragBemerkung = UtilString.NZ(clsRegieDaten.Auftrag.ArbeitsauftragBemerkung)
                 clsRegieDaten.ABATerminDaten.AuftragGUID = UtilString.NZ(m_Warenkorb.AuftragsGUID)
-                If clsRegieDaten.Auftrag.Art = Auftragsdaten.VorgangsArten.Arbeitsauftrag Then
+                If clsRegieDaten.Auftrag.Art = Quatero.RegieDaten.Auftragsdaten.VorgangsArten.Arbeitsauftrag Then
                     ' For a new Arbeitsauftrag that already has a number, that number is kept.
                     ' Otherwise the confirmation number is taken over, cut to MaxMonteure (10)
                     ' characters.
@@ -111,12 +111,12 @@ Partial Public Class EvrovanWarenKorb
                         clsRegieDaten.Auftrag.ArbeitsAuftragsNummer = UtilString.Left(UtilString.NZ(m_Warenkorb.Auftragsbestaetigungsnummer), MaxMonteure)
                     End If
 
-                ElseIf clsRegieDaten.Auftrag.Art = Auftragsdaten.VorgangsArten.WartungsAuftrag Then
+                ElseIf clsRegieDaten.Auftrag.Art = Quatero.RegieDaten.Auftragsdaten.VorgangsArten.WartungsAuftrag Then
                     clsRegieDaten.Auftrag.WartungsAuftragsNummer = UtilString.Left(UtilString.NZ(m_Warenkorb.Auftragsbestaetigungsnummer), MaxMonteure)
                 End If
 
 
-                clsRegieDaten.Auftrag.Vor_LangtextDrucken = m_clsEvrovanWarenKorb.Vorgaben.MitLangText
+                clsRegieDaten.Auftrag.Vor_LangtextDrucken = VorgabenVerwalten.globalVorgaben.MitLangText
                 ' A cart date that is missing or not after the fixed cutoff is replaced by the
                 ' current time.
                 If UtilDate.NZ(m_Warenkorb.Datum) > CDate("01.01.2012") Then
@@ -136,7 +136,7 @@ Partial Public Class EvrovanWarenKorb
                 End If
                 ' The branch depends on m_Standort. With neither Büro nor Notebook, only a message
                 ' is shown, and the order and appointment below are still written.
-                If m_Standort = NotebookAbgleich.AuftragsTyp.Büro Then
+                If m_Standort = NotebookAbgleich.AuftragsTyp.Buero Then
 
                     DatenImBüroEinlesen(clsRegieDaten)
 
@@ -150,7 +150,7 @@ Partial Public Class EvrovanWarenKorb
                 ' DurchgeführteArbeiten there.
                 clsRegieDaten.ABATerminDaten.DurchgeführteArbeiten = clsRegieDaten.Auftrag.DurchgeführteArbeiten
                 clsRegieDaten.ABATerminDaten.Monteur = clsRegieDaten.MonteurName
-                clsRegieDaten.ABATerminDaten.AngestelltenNr = UNZ(clsRegieDaten.MonteurNummer)
+                clsRegieDaten.ABATerminDaten.AngestelltenNr = UtilInt.NZ(clsRegieDaten.MonteurNummer)
                 clsRegieDaten.ABATerminDaten.Termin = clsRegieDaten.Auftrag.Termin
                 clsRegieDaten.ABATerminDaten.Zeit = clsRegieDaten.Auftrag.Zeit
                 clsRegieDaten.Auftrag.BearbeitungSperren = False
@@ -178,9 +178,9 @@ Partial Public Class EvrovanWarenKorb
                 ' Appended after a CRLF even when SonderBemerkung is empty.
                 m_Warenkorb.ZusatzText = m_Warenkorb.ZusatzText & vbCrLf & UtilString.NZ(clsRegieDaten.Auftrag.SonderBemerkung)
             End If
-            If clsRegieDaten.Auftrag.Art = Auftragsdaten.VorgangsArten.Arbeitsauftrag Then
+            If clsRegieDaten.Auftrag.Art = Quatero.RegieDaten.Auftragsdaten.VorgangsArten.Arbeitsauftrag Then
                 m_Warenkorb.Auftragsbestaetigungsnummer = UtilString.NZ(clsRegieDaten.Auftrag.ArbeitsAuftragsNummer)
-            ElseIf clsRegieDaten.Auftrag.Art = Auftragsdaten.VorgangsArten.WartungsAuftrag Then
+            ElseIf clsRegieDaten.Auftrag.Art = Quatero.RegieDaten.Auftragsdaten.VorgangsArten.WartungsAuftrag Then
                 m_Warenkorb.Auftragsbestaetigungsnummer = UtilString.NZ(clsRegieDaten.Auftrag.WartungsAuftragsNummer)
             End If
             m_Warenkorb.Datum = UtilDate.NZ(clsRegieDaten.Auftrag.Erteilt_Am)
@@ -215,14 +215,14 @@ Partial Public Class EvrovanWarenKorb
                 End Try
                 m_Warenkorb.Termin = objTermin
             End If
-            If m_Standort = NotebookAbgleich.AuftragsTyp.Büro Then
+            If m_Standort = NotebookAbgleich.AuftragsTyp.Buero Then
                 ' Overrides the mobilAngelegt value set earlier from MobilErfasst. Office exports
                 ' are always sent as not mobile.
                 m_Warenkorb.mobilAngelegtSpecified = True
                 m_Warenkorb.mobilAngelegt = False
                 m_Warenkorb.eMailSenden = UtilBool.NZ(VorgabenVerwalten.globalVorgaben().Web_ABA_EmailAnKunden)
             ElseIf m_Standort = NotebookAbgleich.AuftragsTyp.Notebook Then
-                m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.freigegeben
+                m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.neu
                 ' The local ABA_Status is checked before the next line replaces it with
                 ' "Verrechnen WEB".
                 If clsRegieDaten.Auftrag.ABA_Status = "Sende teilerl." Then m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.teilerledigt
@@ -241,9 +241,9 @@ Partial Public Class EvrovanWarenKorb
 
             ' Maps the portal status to local ABA_Status text. Statuses not listed here are stored
             ' as their enum name.
-            If m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.freigegeben Then
+            If m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.neu Then
                 ' Uses the "Web_ABA_NachEmpfang" setting, with "verrechnen WEB" as the fallback.
-                clsRegieDaten.Auftrag.ABA_Status = NZ(Vorgabe("Web_ABA_NachEmpfang"), "verrechnen WEB")
+                clsRegieDaten.Auftrag.ABA_Status = NZ(VorgabenVerwalten.globalVorgaben().Web_ABA_NachEmpfang, "verrechnen WEB")
             ElseIf m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.teilerledigt Then
                 clsRegieDaten.Auftrag.ABA_Status = "teilerled. WEB"
             ElseIf m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.abgelehnt Then
@@ -271,7 +271,7 @@ Partial Public Class EvrovanWarenKorb
         Private Sub AnschriftSchreiben(ByRef clsAdressDaten As RegieAdressDaten, ByVal clsWareKorbAdresse As WarenkorbXML.AdressenTyp)
             ' If an exception occurs, a message is shown and the remaining fields are left unset.
             Try
-                clsWareKorbAdresse.AdressNr = UNZ(clsAdressDaten.KundenNummer)
+                clsWareKorbAdresse.AdressNr = UtilInt.NZ(clsAdressDaten.KundenNummer)
                 clsWareKorbAdresse.Anrede = UtilString.NZ(clsAdressDaten.Anrede)
                 clsWareKorbAdresse.Name1 = UtilString.NZ(clsAdressDaten.Name1)
                 clsWareKorbAdresse.Name2 = UtilString.NZ(clsAdressDaten.Name2)
@@ -312,7 +312,7 @@ Partial Public Class EvrovanWarenKorb
         ''' </summary>
         Private Sub AnschriftLesen(ByRef clsAdressDaten As RegieAdressDaten, ByVal clsWarenKorbAdresse As WarenkorbXML.AdressenTyp)
             Try
-                clsAdressDaten.KundenNummer = UNZ(clsWarenKorbAdresse.AdressNr)
+                clsAdressDaten.KundenNummer = UtilInt.NZ(clsWarenKorbAdresse.AdressNr)
                 clsAdressDaten.Anrede = UtilString.Left(UtilString.NZ(clsWarenKorbAdresse.Anrede), 30)
                 clsAdressDaten.Name1 = UtilString.Left(UtilString.NZ(clsWarenKorbAdresse.Name1), 40)
                 clsAdressDaten.Name2 = UtilString.Left(UtilString.NZ(clsWarenKorbAdresse.Name2), 40)

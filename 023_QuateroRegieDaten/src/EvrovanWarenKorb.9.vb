@@ -61,15 +61,15 @@ Partial Public Class EvrovanWarenKorb
             If m_Warenkorb.Kunde IsNot Nothing Then
                 AnschriftLesen(clsRegieDaten.AdresseRechnung, m_Warenkorb.Kunde)
                 clsRegieDaten.AdresseRechnung.DatenSchreiben(clsRegieDaten.VorgangsNummer)
-                If m_Standort = NotebookAbgleich.AuftragsTyp.Büro Then
-                    AdresseSpeichern(m_Warenkorb.Kunde, AdrGruppe.Kunden)
+                If m_Standort = NotebookAbgleich.AuftragsTyp.Buero Then
+                    AdresseSpeichern(m_Warenkorb.Kunde, AdrGruppe.Kunde)
                 End If
             End If
             If m_Warenkorb.LieferAdresse IsNot Nothing Then
                 AnschriftLesen(clsRegieDaten.AdresseArbeit, m_Warenkorb.LieferAdresse)
                 clsRegieDaten.AdresseArbeit.DatenSchreiben(clsRegieDaten.VorgangsNummer)
-                If m_Standort = NotebookAbgleich.AuftragsTyp.Büro Then
-                    AdresseSpeichern(m_Warenkorb.LieferAdresse, AdrGruppe.Kunden)
+                If m_Standort = NotebookAbgleich.AuftragsTyp.Buero Then
+                    AdresseSpeichern(m_Warenkorb.LieferAdresse, AdrGruppe.Kunde)
                 End If
             End If
         End Sub
@@ -95,7 +95,7 @@ Partial Public Class EvrovanWarenKorb
                     If m_Warenkorb.Signatur IsNot Nothing Then
                         '20.06.2012 muessen wir nach der Unterschrift oben noch machen
                         '08.02.2011 einge der Unterschriften gehen verloren
-                        ProgLog.Anlegen(ProgLog.EvrovanModul.RegieDaten, "Unterschrift: " & SigName, ProgLog.Wichtigkeit.Hoch)
+                        ProgLog.Anlegen(ProgLog.EvrovanModul.Kleinteile, "Unterschrift: " & SigName, ProgLog.Wichtigkeit.sehr_kritisch)
                         File.WriteAllBytes(SigName, m_Warenkorb.Signatur)
                     End If
 
@@ -105,7 +105,7 @@ Partial Public Class EvrovanWarenKorb
                         ' Vorgang 4711 without an appointment number gives ABA_4711_01.pdf
                         ' next to Unterschrift_4711_01.png.
                         Dateiname = Dateiname & UtilString.MakeValidFileName("ABA_" & VorgangsNummer & "_" & UtilString.NZ(TerminNummer, "01") & ".pdf")
-                        ProgLog.Anlegen(ProgLog.EvrovanModul.RegieDaten, "PDF: " & Dateiname, ProgLog.Wichtigkeit.Hoch)
+                        ProgLog.Anlegen(ProgLog.EvrovanModul.Kleinteile, "PDF: " & Dateiname, ProgLog.Wichtigkeit.sehr_kritisch)
                         File.WriteAllBytes(Dateiname, m_Warenkorb.PDF)
 
                         '24.10.2014 es wird in allen Programmen immer nur das Design-Layout gedruckt. Also nur dem Layout passende Ausdrucke. Da das immer funktioniert bleibt bei einer Anbindung des Warenkorbes nur noch das Drucken des PDF's übrig. Und das bestenfalls eben nur die Originale
@@ -117,7 +117,7 @@ Partial Public Class EvrovanWarenKorb
                                     Try
                                         AllgemeineFunktionen.PdfDrucken(Dateiname)
                                     Catch ex As Exception
-                                        EvrovanMsgBox.Show("Fehler beim Druck des PDF: " & ex.ToString, EvrovanMsgBoxStyle.exc)
+                                        EvrovanMsgBox.Show("Fehler beim Druck des PDF: " & ex.ToString, EvrovanMsgBoxStyle.PictureExclamation)
                                     End Try
                                 End If
                             End If
@@ -168,9 +168,9 @@ Partial Public Class EvrovanWarenKorb
                 ' Only these statuses change data. On the notebook they are Teilerled_WEB and
                 ' verrechnen_WEB; in the office it is Angekommen_Web. Any other status skips
                 ' straight to the status update below.
-                If m_Standort = NotebookAbgleich.AuftragsTyp.Notebook Then AuftragVeraendert = m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.Teilerled_WEB Or
-                    m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.verrechnen_WEB
-                If m_Standort = NotebookAbgleich.AuftragsTyp.Büro Then AuftragVeraendert = m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.Angekommen_Web
+                If m_Standort = NotebookAbgleich.AuftragsTyp.Notebook Then AuftragVeraendert = m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.TeilErledigt Or
+                    m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.LeistungErbracht
+                If m_Standort = NotebookAbgleich.AuftragsTyp.Buero Then AuftragVeraendert = m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.gesehen
                 If AuftragVeraendert Then
 
 
@@ -184,7 +184,7 @@ Partial Public Class EvrovanWarenKorb
                             AuftragNeu = Not AuftragSchonDa()
                             If AuftragNeu Then LogSchreiben($"Vorgang: {UtilString.NZ(Me.m_Warenkorb.Angebotsnummer)} wurde im Büro nicht gefunden und neu angelegt")
                         End If
-                    ElseIf m_Standort = NotebookAbgleich.AuftragsTyp.Büro Then
+                    ElseIf m_Standort = NotebookAbgleich.AuftragsTyp.Buero Then
                         AuftragNeu = Not AuftragSchonDa()
                         If AuftragNeu Then LogSchreiben($"Vorgang: {UtilString.NZ(Me.m_Warenkorb.Angebotsnummer)} wurde auf Notebook nicht gefunden und neu angelegt")
                     End If
@@ -208,7 +208,7 @@ Partial Public Class EvrovanWarenKorb
                         ' Bare line feeds from the device become CR LF in the remark.
                         clsRegieDaten.ArbeitsauftragBemerkung = UtilString.NZ(Me.m_Warenkorb.ZusatzText).Replace(Chr(10), vbCrLf)
                         clsRegieDaten.Erteilt_Durch = UtilString.Left(UtilString.NZ(Me.m_Warenkorb.erteiltDurch), 30)
-                        clsRegieDaten.KundenGruppe = AdrGruppe.Kunden
+                        clsRegieDaten.KundenGruppe = AdrGruppe.Kunde
 
                         If m_Standort = NotebookAbgleich.AuftragsTyp.Notebook Then
                             '       Kundendaten prüfen
@@ -229,25 +229,25 @@ Partial Public Class EvrovanWarenKorb
                             clsRegieDaten.AdresseRechnung.KundenNummer = UtilInt.NZ(Me.m_Warenkorb.Kunde.AdressNr)
                             clsRegieDaten.AdresseRechnung.Gruppe = 1
                             clsRegieDaten.KundenNummer = UtilInt.NZ(Me.m_Warenkorb.Kunde.AdressNr)
-                            clsRegieDaten.KundenGruppe = UtilInt.NZ(AdrGruppe.Kunden, Me.m_Warenkorb.Kunde)
+                            clsRegieDaten.KundenGruppe = UtilInt.NZ(AdrGruppe.Kunde, Me.m_Warenkorb.Kunde)
                             ' A group of 0 falls back to Kunden.
-                            If clsRegieDaten.KundenGruppe = 0 Then clsRegieDaten.KundenGruppe = AdrGruppe.Kunden
+                            If clsRegieDaten.KundenGruppe = 0 Then clsRegieDaten.KundenGruppe = AdrGruppe.Kunde
 
                             ' The fourth argument is True only for a cloud device whose basket
                             ' already carries a number.
                             If _clsMobileGeräteDaten.Is_EvrovanCloudGerät AndAlso UtilString.IsStringLeer(Me.m_Warenkorb.Angebotsnummer) = False Then
-                                clsRegieDaten.VorgangAnlegen(RegieAuftrag.RegieArten.EvrovanCloud, "", "", True, Me.m_Warenkorb.Angebotsnummer)
+                                clsRegieDaten.VorgangAnlegen(RegieAuftrag.RegieArten.Arbeitsauftrag, "", "", True, Me.m_Warenkorb.Angebotsnummer)
                             Else
-                                clsRegieDaten.VorgangAnlegen(RegieAuftrag.RegieArten.EvrovanCloud, "", "", False, Me.m_Warenkorb.Angebotsnummer)
+                                clsRegieDaten.VorgangAnlegen(RegieAuftrag.RegieArten.Arbeitsauftrag, "", "", False, Me.m_Warenkorb.Angebotsnummer)
                             End If
 
-                            ProgLog.Anlegen(ProgLog.EvrovanModul.RegieDaten, "ManuellerAuftrag: " & UtilString.NZ(Me.m_Warenkorb.Angebotsnummer) & " => Vorgang:" & UtilString.NZ(clsRegieDaten.VorgangsNummer))
+                            ProgLog.Anlegen(ProgLog.EvrovanModul.Kleinteile, "ManuellerAuftrag: " & UtilString.NZ(Me.m_Warenkorb.Angebotsnummer) & " => Vorgang:" & UtilString.NZ(clsRegieDaten.VorgangsNummer))
                             'die Angebotsnummer des Notebook gebens auf dem Warenkorb wird zur Vorgangsnummer
                             Me.m_Warenkorb.Angebotsnummer = UtilString.NZ(clsRegieDaten.VorgangsNummer)
 
-                        ElseIf m_Standort = NotebookAbgleich.AuftragsTyp.Büro Then
+                        ElseIf m_Standort = NotebookAbgleich.AuftragsTyp.Buero Then
                             'Büroauftrag wird beim Notebook immer lokal angelegt
-                            clsRegieDaten.VorgangAnlegen(RegieAuftrag.RegieArten.EvrovanCloud, , UtilString.NZ(Me.m_Warenkorb.Angebotsnummer), True)
+                            clsRegieDaten.VorgangAnlegen(RegieAuftrag.RegieArten.Arbeitsauftrag, "", UtilString.NZ(Me.m_Warenkorb.Angebotsnummer), True)
                         Else
                             MsgBox("Vorgang anlegen - Standort wird nicht unterstützt")
                         End If
@@ -298,7 +298,7 @@ Partial Public Class EvrovanWarenKorb
                         ProzessName = "Statusupdate"
 
                     Else
-                        EvrovanMsgBox.Show("Der Auftrag konnte in der lokalen Datenbank nicht angelegt werden - Bitte setzen Sie sich mit dem quatero Support in Verbindung", EvrovanMsgBoxStyle.Information)
+                        EvrovanMsgBox.Show("Der Auftrag konnte in der lokalen Datenbank nicht angelegt werden - Bitte setzen Sie sich mit dem quatero Support in Verbindung", EvrovanMsgBoxStyle.PictureInformation)
                     End If
 
                 End If
@@ -326,21 +326,21 @@ Partial Public Class EvrovanWarenKorb
                     ' The verrechnen status text comes from the setting Web_ABA_NachEmpfang
                     ' and defaults to "verrechnen WEB". angenommen_WEB sends no update. Every
                     ' other status only produces a message.
-                    If m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.verrechnen_WEB Then
+                    If m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.LeistungErbracht Then
                         Auftrag_AufErledigtSetzen(m_GeräteNummer, m_Warenkorb.AuftragsGUID, m_Warenkorb.Angebotsnummer, UtilString.NZ(VorgabeStr.GetVorgabewert("Web_ABA_NachEmpfang"), "verrechnen WEB"))
-                    ElseIf m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.Teilerled_WEB Then
+                    ElseIf m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.TeilErledigt Then
                         Auftrag_AufErledigtSetzen(m_GeräteNummer, m_Warenkorb.AuftragsGUID, m_Warenkorb.Angebotsnummer, "teilerled. WEB")
-                    ElseIf m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.abgelehnt_WEB Then
+                    ElseIf m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.abgelehnt Then
                         Auftrag_AufErledigtSetzen(m_GeräteNummer, m_Warenkorb.AuftragsGUID, m_Warenkorb.Angebotsnummer, "abgelehnt WEB")
-                    ElseIf m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.angenommen_WEB Then
+                    ElseIf m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.bestaetigt Then
                         'kein Warencode
                     Else
-                        EvrovanMsgBox.Show("Der Vorgang hat den Status: " & CStr(m_Warenkorb.AuftragsStatus) & ". Dieser wird noch nicht verarbeitet", EvrovanMsgBoxStyle.Information + EvrovanMsgBoxStyle.Protokoll)
+                        EvrovanMsgBox.Show("Der Vorgang hat den Status: " & CStr(m_Warenkorb.AuftragsStatus) & ". Dieser wird noch nicht verarbeitet", EvrovanMsgBoxStyle.PictureInformation + EvrovanMsgBoxStyle.Protokoll)
                     End If
 
-                ElseIf m_Standort = NotebookAbgleich.AuftragsTyp.Büro Then
+                ElseIf m_Standort = NotebookAbgleich.AuftragsTyp.Buero Then
                     ' The office reports back only for Angekommen_Web.
-                    If m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.Angekommen_Web Then
+                    If m_Warenkorb.AuftragsStatus = WarenkorbXML.StatusTyp.gesehen Then
                         Auftrag_AufGesehenSetzen(m_GeräteNummer, m_Warenkorb.AuftragsGUID, m_Warenkorb.Angebotsnummer, UtilString.NZ(VorgabenVerwalten.globalVorgaben.Web_ABA_NachEmpfang_AufNote))
                     End If
                 End If
@@ -358,16 +358,16 @@ Partial Public Class EvrovanWarenKorb
         Private Function AuftragPlausiChecken()
             Dim rtnValue As Boolean = True
             If UtilInt.NumLeer(m_clsEvrovanWarenKorb.Evrovan_ServerNr) Then
-                EvrovanMsgBox.Show("Es wurde keine Servernummer angegeben", EvrovanMsgBoxStyle.exc)
+                EvrovanMsgBox.Show("Es wurde keine Servernummer angegeben", EvrovanMsgBoxStyle.PictureExclamation)
                 rtnValue = False
             End If
             If UtilInt.NumLeer(m_clsEvrovanWarenKorb.Evrovan_KdNr) Then
-                EvrovanMsgBox.Show("Es wurde keine Evrovan Kundennummer angegeben", EvrovanMsgBoxStyle.exc)
+                EvrovanMsgBox.Show("Es wurde keine Evrovan Kundennummer angegeben", EvrovanMsgBoxStyle.PictureExclamation)
                 rtnValue = False
             End If
             If m_clsEvrovanWarenKorb.EvrovanCloud = False Then
                 If UtilInt.NumLeer(m_clsEvrovanWarenKorb.MitarbeiterNrFld) Then
-                    EvrovanMsgBox.Show("Es wurde keine MitarbeiterNr angegeben", EvrovanMsgBoxStyle.exc)
+                    EvrovanMsgBox.Show("Es wurde keine MitarbeiterNr angegeben", EvrovanMsgBoxStyle.PictureExclamation)
                     rtnValue = False
                 End If
             Else
@@ -376,19 +376,19 @@ Partial Public Class EvrovanWarenKorb
 
             ' Uses the global location setting, not m_Standort. Only the office side must name
             ' the device the order goes to.
-            If VorgabenVerwalten.globalVorgaben.ABA_AktuellerStandort = NotebookAbgleich.AuftragsTyp.Büro Then
+            If VorgabenVerwalten.globalVorgaben.ABA_AktuellerStandort = NotebookAbgleich.AuftragsTyp.Buero Then
                 If UtilInt.NumLeer(m_clsEvrovanWarenKorb.FuerMitarbeiterNrFld) Then
-                    EvrovanMsgBox.Show("Es wurde nicht angegeben, auf welches Gerät übetragen werden soll", EvrovanMsgBoxStyle.exc)
+                    EvrovanMsgBox.Show("Es wurde nicht angegeben, auf welches Gerät übetragen werden soll", EvrovanMsgBoxStyle.PictureExclamation)
                     rtnValue = False
                 End If
             End If
 
             If UtilString.IsStringLeer(m_clsEvrovanWarenKorb.Benutzer) Then
-                EvrovanMsgBox.Show("Es wurde kein Benutzer angegeben", EvrovanMsgBoxStyle.exc)
+                EvrovanMsgBox.Show("Es wurde kein Benutzer angegeben", EvrovanMsgBoxStyle.PictureExclamation)
                 rtnValue = False
             End If
             If UtilString.IsStringLeer(m_clsEvrovanWarenKorb.Passwort) Then
-                EvrovanMsgBox.Show("Es wurde kein Passwort angegeben", EvrovanMsgBoxStyle.exc)
+                EvrovanMsgBox.Show("Es wurde kein Passwort angegeben", EvrovanMsgBoxStyle.PictureExclamation)
                 rtnValue = False
             End If
             Return rtnValue

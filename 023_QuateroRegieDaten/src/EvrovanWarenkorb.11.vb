@@ -27,7 +27,7 @@ Partial Public Class EvrovanWarenKorb
         ''' Holds whether the document question has been asked and the answer given. Cancel is the
         ''' answer until one is asked.
         ''' </summary>
-        Private _DocboxFrage As New DokumenteDocboxFrage With {.DocboxFrageBereitsGestellt = False, .DocboxFrageAntwort = EvrovanMsgBoxResult.Cancel}
+        Private _DocboxFrage As New DokumenteDocboxFrage With {.DocboxFrageBereitsGestellt = False, .DocboxFrageAntwort = EvrovanMsgBoxResult.EvrovanCancel}
 
         ''' <summary>
         ''' An empty order number never passes. Office installations skip the position checks.
@@ -38,20 +38,20 @@ Partial Public Class EvrovanWarenKorb
                 Return False
             End If
 
-            If m_Standort = NotebookAbgleich.AuftragsTyp.Büro Then
+            If m_Standort = NotebookAbgleich.AuftragsTyp.Buero Then
                 Return True
             End If
 
             ' Any position whose Kennziffer is not LP, AP or TP blocks sending. Apostrophes are
             ' doubled to keep the number a valid SQL literal.
             If Not UtilString.IsStringLeer(RegieAuftrag.SqlConnector.DLookUp("Kennziffer", "KleinteilElemente", "KopfNummer='" & VorgangsNummer.Replace("'", "''") & "' AND (Kennziffer<>'LP' AND Kennziffer<>'AP' AND Kennziffer<>'TP')")) Then
-                EvrovanMsgBox.Show("Achtung - zur Zeit werden nur AP, LP und TP Position unterstützt.", EvrovanMsgBoxStyle.OkOnly + EvrovanMsgBoxIcon.Exclamation, "Senden nicht möglich")
+                EvrovanMsgBox.Show("Achtung - zur Zeit werden nur AP, LP und TP Position unterstützt.", EvrovanMsgBoxStyle.ButtonOKOnly + EvrovanMsgBoxStyle.PictureExclamation, "Senden nicht möglich")
                 Return False
             End If
 
             ' Any position with a non-empty KennungString blocks sending.
             If Not UtilString.IsStringLeer(RegieAuftrag.SqlConnector.DLookUp("KennungString", "KleinteilElemente", "KopfNummer='" & VorgangsNummer.Replace("'", "''") & "' AND isnull(KennungString,'') <>''")) Then
-                EvrovanMsgBox.Show("Achtung - zur Zeit werden keine Positionskennzeichen (Alternativ, Eventual, Paket etc.) unterstützt.", EvrovanMsgBoxStyle.OkOnly + EvrovanMsgBoxIcon.Exclamation, "Senden nicht möglich")
+                EvrovanMsgBox.Show("Achtung - zur Zeit werden keine Positionskennzeichen (Alternativ, Eventual, Paket etc.) unterstützt.", EvrovanMsgBoxStyle.ButtonOKOnly + EvrovanMsgBoxStyle.PictureExclamation, "Senden nicht möglich")
                 Return False
             End If
 
@@ -222,7 +222,7 @@ Partial Public Class EvrovanWarenKorb
                 If AttachmentsGleichSchicken Then
                     DokumenteSenden = clsDokumente.DokumenteSenden()
                 Else
-                    Dim attach As New Quatero.Kundendienst.Allgemein.KT_ABA_Attachments
+                    Dim attach As New KT_ABA_Attachments
                     attach.Nummer = Warenkorb.Angebotsnummer
                     attach.AuftragGUID = m_AuftragsGUID
                     attach.Gesendet = False
@@ -275,8 +275,8 @@ Partial Public Class EvrovanWarenKorb
             Dim Result As Boolean = False
 
             Try
-                If InternetDa() AndAlso EvrovanMsgBox.Show("Internetverbindung erfolgreich geprüft", EvrovanMsgBoxStyle.YesNoCancel + EvrovanMsgBoxIcon.Information, _
-                                 "Auftrag senden", "im Postausgang parken", "Auftrag sofort senden") = EvrovanMsgBoxResult.Yes Then
+                If InternetDa() AndAlso EvrovanMsgBox.Show("Internetverbindung erfolgreich geprüft", EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.PictureInformation, _
+                                 "Auftrag senden", "im Postausgang parken", "Auftrag sofort senden") = EvrovanMsgBoxResult.EvrovanYes Then
                     Dim counter As Integer = 0
                     Dim DateinameAktuellerVorgang As String = ""
                     If VerzeichnisLesen Then
@@ -284,8 +284,8 @@ Partial Public Class EvrovanWarenKorb
                     End If
 
                     ' For ABA Only
-                    Dim SendDocsWithEachOrder As Boolean = EvrovanMsgBox.Show("Sollen die Anhänge (z.B. Fotos) gleich mit gesendet werden", EvrovanMsgBoxStyle.YesNoCancel + EvrovanMsgBoxIcon.Information, _
-                                                                "Anhänge senden", "später manuell", "Anhänge übertragen") = EvrovanMsgBoxResult.Yes
+                    Dim SendDocsWithEachOrder As Boolean = EvrovanMsgBox.Show("Sollen die Anhänge (z.B. Fotos) gleich mit gesendet werden", EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.PictureInformation, _
+                                                                "Anhänge senden", "später manuell", "Anhänge übertragen") = EvrovanMsgBoxResult.EvrovanYes
 
                     ' Sends one order per pass, then reads the next XML from the outbox. Ends when
                     ' no file is left, when a file cannot be loaded, or when a send fails. Orders
@@ -334,7 +334,7 @@ Partial Public Class EvrovanWarenKorb
             PostausgangInsBüroSenden = False
 
             m_clsEvrovanWarenKorb.FuerMitarbeiterNrFld = VorgabenVerwalten.globalVorgaben.ABA_GeräteNummer
-            m_clsEvrovanWarenKorb.AuftragsTyp = NotebookAbgleich.AuftragsTyp.Büro
+            m_clsEvrovanWarenKorb.AuftragsTyp = NotebookAbgleich.AuftragsTyp.Buero
 
             Return CBool(PostausgangSenden(clsRegieDaten, True))
 
@@ -365,7 +365,7 @@ Partial Public Class EvrovanWarenKorb
                     ' field is written only when its flag is True. Status and e-mail fields are
                     ' therefore output only for office orders.
                     m_Warenkorb.eMailSendenSpecified = True
-                    If m_Standort = NotebookAbgleich.AuftragsTyp.Büro Then
+                    If m_Standort = NotebookAbgleich.AuftragsTyp.Buero Then
                         m_Warenkorb.AuftragsStatusSpecified = True
                         m_Warenkorb.eMailSenden = UtilBool.NZ(EmailAnKundenSenden)
                         m_Warenkorb.eMailText = UtilString.NZ(VorgabenVerwalten.globalVorgaben.GET_ABA_Email_Text)
@@ -378,21 +378,21 @@ Partial Public Class EvrovanWarenKorb
                     ' Field installations send the order with status Open and its attachments at
                     ' once. Only after both succeed is the order GUID stored back into the
                     ' appointment data.
-                    If m_Standort = NotebookAbgleich.AuftragsTyp.Außen Then
-                        If SendeAuftrag(NotebookAbgleich.StatusTyp.Open) AndAlso DokumenteSenden(m_Warenkorb, True) Then
+                    If m_Standort = NotebookAbgleich.AuftragsTyp.IPad Then
+                        If SendeAuftrag(NotebookAbgleich.StatusTyp.Neu) AndAlso DokumenteSenden(m_Warenkorb, True) Then
                             clsRegieDaten.ABATerminDaten.AuftragGUID = m_AuftragsGUID
                             clsRegieDaten.ABATerminDaten.Schreiben(UtilInt.NZ(EmpfängerGeräteNummer, 0), True)
                             WarenkorbBesetzenUndSenden = True
                         End If
-                    ElseIf m_Standort = NotebookAbgleich.AuftragsTyp.Büro Then
+                    ElseIf m_Standort = NotebookAbgleich.AuftragsTyp.Buero Then
                         m_Warenkorb.AuftragsGUID = m_AuftragsGUID
 
                         If Not WarenkopExport(m_Warenkorb, AllgemeineFunktionen.GetPostausgangVerzeichnis()) Then
                             WarenkorbBesetzenUndSenden = False
                             ' Only No ends here. Any other answer goes on to send the basket from
                             ' memory.
-                            If EvrovanMsgBox.Show("Der aktuelle Auftrag konnte nicht in den Postausgang übertragen werden", EvrovanMsgBoxStyle.YesNoCancel + EvrovanMsgBoxIcon.Information, _
-                                               "senden versuchen", "senden abbrechen", "Fehler beim Postausgang") = EvrovanMsgBoxResult.No Then
+                            If EvrovanMsgBox.Show("Der aktuelle Auftrag konnte nicht in den Postausgang übertragen werden", EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.PictureInformation, _
+                                               "senden versuchen", "senden abbrechen", "Fehler beim Postausgang") = EvrovanMsgBoxResult.EvrovanNo Then
                                 Return WarenkorbBesetzenUndSenden
                             End If
                         Else
@@ -422,8 +422,8 @@ Partial Public Class EvrovanWarenKorb
 
             Try
                 If dtVorgänge Is Nothing OrElse dtVorgänge.Rows.Count = 0 Then
-                    EvrovanMsgBox.Show("Es wurde kein gültiger Auftrag (Termin / Zeit / Monteur prüfen) zum Senden übergeben", EvrovanMsgBoxStyle.Exclamation)
-                    AllgemeineFunktionen.LogSchreiben("Warenkorb senden - Kein Satz", Quatero.Basis.ProgLog.Wichtigkeit.Fehler)
+                    EvrovanMsgBox.Show("Es wurde kein gültiger Auftrag (Termin / Zeit / Monteur prüfen) zum Senden übergeben", EvrovanMsgBoxStyle.PictureExclamation)
+                    AllgemeineFunktionen.LogSchreiben("Warenkorb senden - Kein Satz", Quatero.Basis.ProgLog.Wichtigkeit.kritisch)
                 Else
                     ' In cloud mode every row goes to device number 999. Otherwise each row's
                     ' Gerätenummer is used. Rows not marked Abgleichen, rows where NumLeer reports
@@ -441,7 +441,7 @@ Partial Public Class EvrovanWarenKorb
                                     WarenkorbOK = WarenkorbBesetzenUndSenden(CStr(Vorgang.Item("Vorgang")), UtilInt.NZ(WarenkorbGerätenummer))
                                     If WarenkorbOK Then
                                     Else
-                                        EvrovanMsgBox.Show("Der Vorgang: " & Vorgang.Item("Vorgang") & " konnte nicht gesendet werden", EvrovanMsgBoxStyle.Exclamation)
+                                        EvrovanMsgBox.Show("Der Vorgang: " & Vorgang.Item("Vorgang") & " konnte nicht gesendet werden", EvrovanMsgBoxStyle.PictureExclamation)
                                     End If
                                 End If
                             End If

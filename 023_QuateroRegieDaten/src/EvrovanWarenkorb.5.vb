@@ -44,7 +44,7 @@ Partial Public Class EvrovanWarenKorb
                 ' A False result skips this article with one message; the loop goes on with the
                 ' next row.
                 If Me.Zeichen_Check(StrCheck) = False Then
-                    EvrovanMsgBox.Show("Beim Artikel HKZ: " & NZ(r("HKZ")) & ", BestellNr:" & NZ(r("BestellNr")) & " wurden ungültige Zeichen gefunden, der Artikel wird nicht gesendet", EvrovanMsgBoxStyle.OkOnly)
+                    EvrovanMsgBox.Show("Beim Artikel HKZ: " & NZ(r("HKZ")) & ", BestellNr:" & NZ(r("BestellNr")) & " wurden ungültige Zeichen gefunden, der Artikel wird nicht gesendet", EvrovanMsgBoxStyle.ButtonOKOnly)
                     Return False
                 End If
 
@@ -98,10 +98,10 @@ Partial Public Class EvrovanWarenKorb
                 If WEBartikel.ArtikelArtSpecified Then
                     ' Kennung 0 stands for Artikel and 60 for Dienstleistung, the same mapping
                     ' used when sending.
-                    If WEBartikel.ArtikelArt = WebService.TelbeNia.EvrovanPadXML.ArtikelArtTyp.Artikel Then
+                    If WEBartikel.ArtikelArt = WebService.TelbeNia.EvrovanPadXML.ArtikelArtTyp.Material Then
                         sqlShort.AddFeldWithValue("Kennung", 0)
 
-                    ElseIf WEBartikel.ArtikelArt = WebService.TelbeNia.EvrovanPadXML.ArtikelArtTyp.Dienstleistung Then
+                    ElseIf WEBartikel.ArtikelArt = WebService.TelbeNia.EvrovanPadXML.ArtikelArtTyp.Lohn Then
                         sqlShort.AddFeldWithValue("Kennung", 60)
 
                     End If
@@ -224,7 +224,7 @@ Partial Public Class EvrovanWarenKorb
 
                                 ' Also shown when the list could not be loaded, then with a count
                                 ' of 0.
-                                EvrovanMsgBox.Show(iZahl.ToString & " Artikeldaten wurden verarbeitet - Auftragserfassung bitte neu starten", EvrovanMsgBoxStyle.OkOnly)
+                                EvrovanMsgBox.Show(iZahl.ToString & " Artikeldaten wurden verarbeitet - Auftragserfassung bitte neu starten", EvrovanMsgBoxStyle.ButtonOKOnly)
 
                                 Return True
 
@@ -307,10 +307,10 @@ Partial Public Class EvrovanWarenKorb
                             ArtikelWebService.BestellNr = NZ(row("BestellNr"))
 
                             If UtilInt.NZ(row("Kennung")) = 0 Then
-                                ArtikelWebService.ArtikelArt = WebService.TelbeNia.EvrovanPadXML.ArtikelArtTyp.Artikel
+                                ArtikelWebService.ArtikelArt = WebService.TelbeNia.EvrovanPadXML.ArtikelArtTyp.Material
                                 ArtikelWebService.ArtikelArtSpecified = True
                             ElseIf UtilInt.NZ(row("Kennung")) = 60 Then
-                                ArtikelWebService.ArtikelArt = WebService.TelbeNia.EvrovanPadXML.ArtikelArtTyp.Dienstleistung
+                                ArtikelWebService.ArtikelArt = WebService.TelbeNia.EvrovanPadXML.ArtikelArtTyp.Lohn
                                 ArtikelWebService.ArtikelArtSpecified = True
                             Else
                                 ArtikelWebService.ArtikelArtSpecified = False
@@ -404,7 +404,7 @@ Partial Public Class EvrovanWarenKorb
             Private Sub AdressDatenFelderSetzen(sqlShort As Object, adr As WebService.TelbeNia.EvrovanPadXML.AdressTyp)
 
                 sqlShort.AddFeldWithValue("Nummer", NZ(adr.AdressNr))
-                sqlShort.AddFeldWithValue("Gruppe", NZ(Adressen.Allgemein.AdrGruppe.Kunden))
+                sqlShort.AddFeldWithValue("Gruppe", NZ(Adressen.Allgemein.AdrGruppe.Kunde))
                 sqlShort.AddFeldWithValue("Suchname", NZ(adr.Suchname))
                 sqlShort.AddFeldWithValue("Anrede", NZ(adr.Anrede))
                 sqlShort.AddFeldWithValue("Name1", NZ(adr.Name1))

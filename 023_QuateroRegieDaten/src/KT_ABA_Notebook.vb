@@ -76,7 +76,7 @@ Public Class KT_ABA_Notebook
         Dim Wert As KDMesswerteWarenkorbZeilenWerte
 
         If dtMesswerte Is Nothing Then
-            EvrovanMsgBox.Show("Es wurde keinen Ausstattung zum speichern gefunden", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Es wurde keinen Ausstattung zum speichern gefunden", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 
@@ -124,7 +124,7 @@ Public Class KT_ABA_Notebook
         Dim Wert As KDAusstattungWarenkorbZeilenWerte
 
         If dtAusstattung Is Nothing Then
-            EvrovanMsgBox.Show("Es wurde keinen Ausstattung zum speichern gefunden", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Es wurde keinen Ausstattung zum speichern gefunden", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 

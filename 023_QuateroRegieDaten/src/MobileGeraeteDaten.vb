@@ -49,7 +49,7 @@ Public Class MobileGeräteDaten
         StatusTimerMinuten = 15
         IDS_Benutzer = ""
         IDS_Passwort = ""
-        GeraeteArt = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.None
+        GeraeteArt = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.Alle
     End Sub
 
     Public ReadOnly Property Is_EvrovanCloudGerät() As Boolean
@@ -99,14 +99,14 @@ Public Class MobileGeräteDaten
             If tbl.Rows.Count = 0 Then
                 'Monteur hat nicht das passende Gerät
                 If MitMeldungen Then
-                    EvrovanMsgBox.Show("Für den aktuellen Benutzer wurde kein entsprechendes Gerät: " & IN_GeräteType.ToString() & " gefunden - Bitte im Büro prüfen lassen", Basis.Forms.EvrovanMsgBoxStyle.Information)
+                    EvrovanMsgBox.Show("Für den aktuellen Benutzer wurde kein entsprechendes Gerät: " & IN_GeräteType.ToString() & " gefunden - Bitte im Büro prüfen lassen", Basis.Forms.EvrovanMsgBoxStyle.PictureInformation)
                 End If
                 ' Falls back to any device of the technician, so the caller may get a device of
                 ' another type; only the dialogs tell the user.
                 tbl = RegieAuftrag.SqlConnector.GetData("Select * FROM MobileGeräte WHERE MonteurNummer=" & MonteurNummer)
                 If tbl.Rows.Count > 0 Then
                     If MitMeldungen Then
-                        EvrovanMsgBox.Show("Anderer Gerätetyp gefunden - Bitte im Büro prüfen lassen", Basis.Forms.EvrovanMsgBoxStyle.Information)
+                        EvrovanMsgBox.Show("Anderer Gerätetyp gefunden - Bitte im Büro prüfen lassen", Basis.Forms.EvrovanMsgBoxStyle.PictureInformation)
                     End If
                 End If
             End If
@@ -139,7 +139,7 @@ Public Class MobileGeräteDaten
             Return True
         Else
             If MitMeldungen Then
-                EvrovanMsgBox.Show("Es wurden keine Daten zu der Nummer gefunden: " & Nummer, Basis.Forms.EvrovanMsgBoxStyle.Information)
+                EvrovanMsgBox.Show("Es wurden keine Daten zu der Nummer gefunden: " & Nummer, Basis.Forms.EvrovanMsgBoxStyle.PictureInformation)
             End If
             Return False
         End If
@@ -160,7 +160,7 @@ Public Class MobileGeräteDaten
             Nummer = NeueGeräteNummer
         End If
         If Nummer = 999 Then
-            GeraeteArt = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.EvrovanCloud
+            GeraeteArt = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.Cloud
             Bezeichnung = "EvrovanCloud"
             Benutzer = "EvrovanCloud"
             ' The cloud device belongs to no technician.
@@ -220,5 +220,5 @@ Public Class MobileGeräteDaten
     ''' Dialogs are shown only when the caller turns this on.
     ''' </summary>
     Public Property MitMeldungen As Boolean = False
-    Public Property IN_GeräteType As WebService.TelbeNia.NotebookAbgleich.AuftragsTyp = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.None
+    Public Property IN_GeräteType As WebService.TelbeNia.NotebookAbgleich.AuftragsTyp = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.Alle
 End Class

@@ -267,7 +267,7 @@ Public Class PDA_LINK
         ' Without MitMeldungen, a missing link passes silently.
         If MitMeldungen Then
             EvrovanMsgBox.Show("Es wurden keine Daten zu der Gerätenummer gefunden: " & PDA_Nummer &
-                            ", Textbausteine:" & intKey, EvrovanMsgBoxStyle.OKOnly)
+                            ", Textbausteine:" & intKey, EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
     End Sub
 
@@ -288,7 +288,7 @@ Public Class PDA_LINK
         End If
         If MitMeldungen Then
             EvrovanMsgBox.Show("Es wurden keine Aufträge zu der Gerätenummer gefunden: " & PDA_Nummer &
-                            ", Auftrag:" & strKey, EvrovanMsgBoxStyle.OKOnly)
+                            ", Auftrag:" & strKey, EvrovanMsgBoxStyle.ButtonOKOnly)
 
         End If
     End Sub
@@ -307,7 +307,7 @@ Public Class PDA_LINK
         End If
         If MitMeldungen Then
             EvrovanMsgBox.Show("Es wurden keine Daten zu der Gerätenummer gefunden: " & PDA_Nummer &
-                            ", Adresse:" & intKey, EvrovanMsgBoxStyle.OKOnly)
+                            ", Adresse:" & intKey, EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
     End Sub
 
@@ -325,7 +325,7 @@ Public Class PDA_LINK
         End If
         If MitMeldungen Then
             EvrovanMsgBox.Show("Es wurden keine Daten zu der Gerätenummer gefunden: " & PDA_Nummer &
-                            ", Adresse:" & intKey, EvrovanMsgBoxStyle.OKOnly)
+                            ", Adresse:" & intKey, EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
 
     End Sub
@@ -344,7 +344,7 @@ Public Class PDA_LINK
         End If
         If MitMeldungen Then
             EvrovanMsgBox.Show("Es wurden keine Daten zu der Gerätenummer gefunden: " & PDA_Nummer &
-                            ", ArtikelID:" & intKey, EvrovanMsgBoxStyle.OKOnly)
+                            ", ArtikelID:" & intKey, EvrovanMsgBoxStyle.ButtonOKOnly)
 
         End If
     End Sub

@@ -320,11 +320,11 @@ Public Class Positionsdaten
         If Not UtilString.IsStringLeer(Artikel_HKZ) AndAlso Not UtilString.IsStringLeer(Artikel_BestellNr) Then
             ArtikelSuche.SuchBegriff = """" & Artikel_BestellNr & """"
             ArtikelSuche.HKZ = Artikel_HKZ
-            ArtikelSuche.SuchIndex = Quatero.Artikel.Daten.ArtikelSuche.SuchIndexe.BestellNr
+            ArtikelSuche.SuchIndex = Quatero.Artikel.Daten.ArtikelSuche.SuchIndexe.cnstBestellNrSuche
         Else
 
             ArtikelSuche.SuchBegriff = CStr(Artikel_ID)
-            ArtikelSuche.SuchIndex = Quatero.Artikel.Daten.ArtikelSuche.SuchIndexe.ArtikelID
+            ArtikelSuche.SuchIndex = Quatero.Artikel.Daten.ArtikelSuche.SuchIndexe.cnstID
         End If
         ArtikelSuche.LangTextLesen = True
         ArtikelSuche.GefundeneZumUebernehmenMarkieren = True
@@ -682,7 +682,7 @@ Public Class Positionsdaten
     ''' </summary>
     Private Sub ArtikelUGS_DatenÜbernehmen()
         Dim ArtikelSatzverarbeiten As New Artikel.Daten.ArtikelSatzVerarbeiten()
-        ArtikelSatzverarbeiten.DatenSourceFürOpenFestlegen = Quatero.Artikel.Daten.Sätze.DatenSourceBeimLesen.ArtikelUGS
+        ArtikelSatzverarbeiten.DatenSourceFürOpenFestlegen = Quatero.Artikel.Daten.Sätze.DatenSourceBeimLesen.Artikel_UGS
         ArtikelSatzverarbeiten.Open("Sortierung", "1=1")
         ArtikelSatzverarbeiten.LangTextLesen = True
         Dim uebergespg As Double
@@ -811,8 +811,8 @@ Public Class Positionsdaten
                 If RegieVorgaben.PosVermindernFragen Then
                     PositionsNummerAnpassen(VerschiebeRichtung.Hoch, CLng(LaufendeNummer))
                 Else
-                    Dim Antwort As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Sollen die Positionsnummern der nachfolgenden Positionen angepasst werden", EvrovanMsgBoxStyle.YesNo, "Positionsnummern anpassen", "Positionsnummern nicht anpassen")
-                    If Antwort = EvrovanMsgBoxResult.Yes Then
+                    Dim Antwort As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Sollen die Positionsnummern der nachfolgenden Positionen angepasst werden", EvrovanMsgBoxStyle.ButtonYesNo, "Positionsnummern anpassen", "Positionsnummern nicht anpassen")
+                    If Antwort = EvrovanMsgBoxResult.EvrovanYes Then
                         PositionsNummerAnpassen(VerschiebeRichtung.Hoch, CLng(LaufendeNummer))
                     End If
                 End If
@@ -923,7 +923,7 @@ Public Class Positionsdaten
         ZuschlagMulti = UtilDouble.NZ(RegieAuftrag.SqlConnector.DLookUp("ZuschlagMulti", "KleinteilKopf", "Nummer='" & SqlText(VorgangsNummer) & "'"), 0)
         'Preispflegen
         Dim Preiswahl As Integer
-        Dim preisfrm As New Quatero.Regie_Utilities.Regie_Preispflege()
+        Dim preisfrm As New Quatero.Regie_Utilities.Regie_PreisWahl()
         preisfrm.ShowDialog()
         Preiswahl = preisfrm.PreisWahl
 

@@ -28,7 +28,7 @@ Public Class RegieAdressDaten
         Get
             ' Looked up by customer number in group 1 only, whatever Gruppe holds. Without a
             ' customer number no query runs and the result is empty.
-            If Not NumLeer(KundenNummer) Then Return NZ(RegieAuftrag.SqlConnector.DLookUp("RechnungsMail", "Adressen", "Nummer=" & KundenNummer & " AND Gruppe=" & 1))
+            If Not UtilDouble.NumLeer(KundenNummer) Then Return NZ(RegieAuftrag.SqlConnector.DLookUp("RechnungsMail", "Adressen", "Nummer=" & KundenNummer & " AND Gruppe=" & 1))
             Return ""
         End Get
     End Property
@@ -36,7 +36,7 @@ Public Class RegieAdressDaten
     Public ReadOnly Property Email As String
         Get
             Dim mailAdresse As String = ""
-            If Not NumLeer(KundenNummer) Then
+            If Not UtilDouble.NumLeer(KundenNummer) Then
                 mailAdresse = RechnungsEmail
                 ' The general e-mail is a fallback, queried only when the billing address is
                 ' empty, so one read can cost two lookups.

@@ -98,7 +98,7 @@ Partial Public Class RegieAuftrag
     Public Property ArbeitsauftragBemerkung As String = ""
 
     Public Property Erteilt_Durch As String = ""
-    Public Property Standort As AuftragsTyp = AuftragsTyp.Lokal
+    Public Property Standort As AuftragsTyp = AuftragsTyp.Buero
 
     Private Property Hauptlager As Integer
 
@@ -741,7 +741,7 @@ Partial Public Class RegieAuftrag
 
             End If
 
-            Auftrag.Kupferpreis = UtilDouble.NZ(Quatero.Artikel.Daten.VorgabenVerwalten.globalVorgaben.Artikel_Kupferpreis, 0)
+            Auftrag.Kupferpreis = UtilDouble.NZ(Quatero.Artikel.VorgabenVerwalten.globalVorgaben.Artikel_Kupferpreis, 0)
 
             ' If the configured status is not found, the status falls back to "erfasst".
             Auftrag.ABA_Status = UtilString.NZ(SqlConnector.DLookUp("Bezeichnung", "KT_ABA_Status", "PK=" & UtilInt.NZ(VorgabenVerwalten.globalVorgaben.Regie_ABAStatus)), "erfasst")
@@ -935,7 +935,7 @@ Partial Public Class RegieAuftrag
             Auftrag.Erteilt_Durch = Erteilt_Durch
             Auftrag.ABA_Status = "erfasst"
             ' Web orders get the configured status on receipt instead of "erfasst".
-            If Standort = AuftragsTyp.Web Then
+            If Standort = AuftragsTyp.Cloud Then
                 Auftrag.ABA_Status = VorgabenVerwalten.globalVorgaben().Web_ABA_NachEmpfang_AufNote
             End If
 
@@ -1091,7 +1091,7 @@ Partial Public Class RegieAuftrag
             ' The number counts as manual only when a non-empty string was passed.
             Nummer.ManuelleNummer = (IsStringLeer(ManuelleVorgangsnummer) = False)
 
-            Nummer.BelegArt = Nummernkreise.Beleg.Regievorgang
+            Nummer.BelegArt = Nummernkreise.Beleg.KleinteileVorgang
             Nummer.NeueNummer()
 
             ' The vorgang number and the header number are the same value. All later writes
@@ -1100,7 +1100,7 @@ Partial Public Class RegieAuftrag
             Auftrag.Nummer = VorgangsNummer
             Auftrag.Art = VorgangsArt
             ' Orders whose Standort is Web are flagged as captured on a mobile device.
-            If Standort = AuftragsTyp.Web Then Auftrag.MobilErfasst = True
+            If Standort = AuftragsTyp.Cloud Then Auftrag.MobilErfasst = True
 
             'Durchführung erzeugen, Adressdaten setzen
             If Not RechnungsAdresse Is Nothing Then
@@ -1145,8 +1145,8 @@ Partial Public Class RegieAuftrag
                     VorgabenFürNeueRechnung(ManuelleNummerDesStatus, KalkualtionsArt, , RechnungsNummerVergeben)
                     NeueAuftragsNummer = Auftrag.RechnungNummer
                     If Not IsStringLeer(NeueAuftragsNummer) Then
-                        ProgLog.Anlegen(ProgLog.EvrovanModul.Regie, "Neue Rechnungsnummer für Vorgang:" & VorgangsNummer & " angefordert(.net): " & NeueAuftragsNummer,
-                                        ProgLog.Wichtigkeit.Hinweis)
+                        ProgLog.Anlegen(ProgLog.EvrovanModul.Kleinteile, "Neue Rechnungsnummer für Vorgang:" & VorgangsNummer & " angefordert(.net): " & NeueAuftragsNummer,
+                                        ProgLog.Wichtigkeit.unkritisch)
                     End If
 
                     ' The billing address is read from the address master only when none was

@@ -28,7 +28,7 @@ Public Class RegiePositionen
         ' Without an order number the DELETE would be keyed on an empty KopfNummer, so the call
         ' stops here.
         If Basis.Datentypen.UtilString.IsStringLeer(VorgangsNummer) Then
-            EvrovanMsgBox.Show("Löschen der Positionen nicht möglich - keine Vorgangsnummer angegeben", EvrovanMsgBoxStyle.EVROVAN_ABORT)
+            EvrovanMsgBox.Show("Löschen der Positionen nicht möglich - keine Vorgangsnummer angegeben", EvrovanMsgBoxStyle.PictureCritical)
             Exit Sub
         End If
 
@@ -86,7 +86,7 @@ Public Class RegiePositionen
             Dim res As SqlConnectResult = RegieAuftrag.SqlConnector.GetDataEdit(Sql)
             Return res
         Catch ex As Exception
-            EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.EVROVAN_OK)
+            EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.ButtonOKOnly)
             ' The error has already been shown, so callers must check for Nothing.
             Return Nothing
         End Try
@@ -122,7 +122,7 @@ Public Class RegiePositionen
             Tbl = RegieAuftrag.SqlConnector.GetData(Sql)
             Return Tbl
         Catch ex As Exception
-            EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.EVROVAN_OK)
+            EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.ButtonOKOnly)
             Return Nothing
         End Try
 
@@ -138,7 +138,7 @@ Public Class RegiePositionen
             Tbl = RegieAuftrag.SqlConnector.GetData(Sql)
             Return Positionen.DatenLesen(Tbl)
         Catch ex As Exception
-            EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.EVROVAN_OK)
+            EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.ButtonOKOnly)
             Return False
         End Try
     End Function
@@ -153,7 +153,7 @@ Public Class RegiePositionen
             Tbl = RegieAuftrag.SqlConnector.GetData(Sql)
             Return Positionen.DatenLesen(Tbl)
         Catch ex As Exception
-            EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.EVROVAN_OK)
+            EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.ButtonOKOnly)
             Return False
         End Try
     End Function
@@ -220,7 +220,7 @@ Public Class RegiePositionen
             Return Positionen.DatenLesen(Tbl)
 
         Catch ex As Exception
-            EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.EVROVAN_OK)
+            EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.ButtonOKOnly)
             Return False
 
         End Try

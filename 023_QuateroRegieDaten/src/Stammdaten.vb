@@ -79,7 +79,7 @@ Partial Public Class EvrovanWarenKorb
                         If Not UtilString.IsStringLeer(Me.m_clsStammdaten.strStammZipDateiName) Then 'Datei wurde geladen
                             ' Only ZIP and 7zip packs are unpacked. Any other pack type is
                             ' expected to arrive as Monteure.xml directly.
-                            If Me.m_clsStammdaten.PackTyp = NotebookAbgleich.PackTyp.ZIP OrElse Me.m_clsStammdaten.PackTyp = NotebookAbgleich.PackTyp._7zip Then
+                            If Me.m_clsStammdaten.PackTyp = NotebookAbgleich.PackTyp.ZIP OrElse Me.m_clsStammdaten.PackTyp = NotebookAbgleich.PackTyp.SevenZip Then
                                 UtilDienst.DateiEntpacken(path & Me.m_clsStammdaten.strStammZipDateiName, "") 'Monteure.xml auspacken
                             End If
 

@@ -53,7 +53,7 @@ Public Class StapelVerarbeitung
                 RegieAuftrag.SqlConnector.RunSql("INSERT INTO KleinteilStapelDruck  (ProgId,Sort,KundenNummer,Gruppe,SortOrg) Values ('" & SqlText(m_ProgId) & "'," & i & "," & h_KundenNummer & ", " & h_gruppe & "," & h_Sort & ")")
                 i = i + 1
                 If i >= MaxStapel Then
-                    EvrovanMsgBox.Show("Sie könnern nur 5000 Rechnungen auf einmal drucken", EvrovanMsgBoxStyle.OkOnly)
+                    EvrovanMsgBox.Show("Sie könnern nur 5000 Rechnungen auf einmal drucken", EvrovanMsgBoxStyle.ButtonOKOnly)
                     Return False
                 End If
                 MerkeSort(i) = h_Sort
@@ -226,7 +226,7 @@ Public Class StapelVerarbeitung
             ' guards the message.
             If (UtilInt.NumLeer(r("Rech_AdrNummer")) Or UtilInt.NumLeer(r("Rech_AdrGruppe"))) Then
                 Try
-                    EvrovanMsgBox.Show("Achtung - Sie haben eine ungültige Rechnungsadresse angegeben. Bitte überprüfen Sie Ihre Kundendienstdaten", EvrovanMsgBoxStyle.Exclamation Or EvrovanMsgBoxStyle.OkOnly, "Stapelverarbeitung: " & UtilString.NZ(r("Suchname")))
+                    EvrovanMsgBox.Show("Achtung - Sie haben eine ungültige Rechnungsadresse angegeben. Bitte überprüfen Sie Ihre Kundendienstdaten", EvrovanMsgBoxStyle.PictureExclamation Or EvrovanMsgBoxStyle.ButtonOKOnly, "Stapelverarbeitung: " & UtilString.NZ(r("Suchname")))
                 Catch XE As Exception
                 End Try
                 Return False

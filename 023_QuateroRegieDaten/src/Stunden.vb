@@ -118,12 +118,12 @@ Public Class Stunden
                 Return False
             End If
         Catch ex As Exception
-            EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.ButtonOKOnly)
             Return False
         End Try
     End Function
     Private Sub Init()
-        Typ = WarenkorbXML.ArbeitszeitTyp.Service
+        Typ = WarenkorbXML.ArbeitszeitTyp.Arbeit
         Von = Nothing
         Bis = Nothing
         Monteur = Nothing
@@ -163,19 +163,19 @@ Public Class Stunden
             ' Saving needs an order and appointment number, times from 2000 on and a technician.
             ' Each failure is shown and logged, and returns False before any database access.
             If UtilString.IsStringLeer(VorgangNummer) OrElse UtilString.IsStringLeer(LfdNr_Termin) Then
-                EvrovanMsgBox.Show("Vorgang / TerminNr wurde nicht angeben", EvrovanMsgBoxStyle.Exclamation)
-                ProgLog.Anlegen(ProgLog.EvrovanModul.RegieRoutinen, "Stundenschreiben: Es wurde keine gültige VorgangNummer oder Terminnummer übergeben", ProgLog.Wichtigkeit.Hoch)
+                EvrovanMsgBox.Show("Vorgang / TerminNr wurde nicht angeben", EvrovanMsgBoxStyle.PictureExclamation)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.Kleinteile, "Stundenschreiben: Es wurde keine gültige VorgangNummer oder Terminnummer übergeben", ProgLog.Wichtigkeit.sehr_kritisch)
                 Return False
             End If
             If UtilDate.NZ(Von).Year < 2000 Or UtilDate.NZ(Bis).Year < 2000 Then
-                EvrovanMsgBox.Show("Es wurde keine gültige Zeit übergeben - Schreiben der Stunden nicht möglich Vorgang: " & VorgangNummer, EvrovanMsgBoxStyle.Exclamation)
-                ProgLog.Anlegen(ProgLog.EvrovanModul.RegieRoutinen, "Stundenschreiben: Es wurde keine gültige Zeit übergeben" & VorgangNummer, ProgLog.Wichtigkeit.Hoch)
+                EvrovanMsgBox.Show("Es wurde keine gültige Zeit übergeben - Schreiben der Stunden nicht möglich Vorgang: " & VorgangNummer, EvrovanMsgBoxStyle.PictureExclamation)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.Kleinteile, "Stundenschreiben: Es wurde keine gültige Zeit übergeben" & VorgangNummer, ProgLog.Wichtigkeit.sehr_kritisch)
                 Return False
             End If
 
             If UtilInt.NumLeer(Monteur) Then
-                EvrovanMsgBox.Show("Es wurde keine gültige Monteurnummer übergeben - Schreiben der Stunden nicht möglich Vorgang: " & VorgangNummer, EvrovanMsgBoxStyle.Exclamation)
-                ProgLog.Anlegen(ProgLog.EvrovanModul.RegieRoutinen, "Stundenschreiben: Es wurde keine gültige Monteurnummer übergeben" & VorgangNummer, ProgLog.Wichtigkeit.Hoch)
+                EvrovanMsgBox.Show("Es wurde keine gültige Monteurnummer übergeben - Schreiben der Stunden nicht möglich Vorgang: " & VorgangNummer, EvrovanMsgBoxStyle.PictureExclamation)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.Kleinteile, "Stundenschreiben: Es wurde keine gültige Monteurnummer übergeben" & VorgangNummer, ProgLog.Wichtigkeit.sehr_kritisch)
                 Return False
             End If
             ' Automatik inserts when LfdNr is empty or no row has this key, and updates otherwise.
@@ -197,7 +197,7 @@ Public Class Stunden
             End If
 
         Catch ex As Exception
-            EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.ButtonOKOnly)
             Return False
         End Try
     End Function
@@ -235,6 +235,6 @@ Public Class Stunden
         Verrechnet = False
         ' A new object starts on appointment 01 as a Service entry with zero duration and break.
         LfdNr_Termin = "01"
-        Typ = WarenkorbXML.ArbeitszeitTyp.Service
+        Typ = WarenkorbXML.ArbeitszeitTyp.Arbeit
     End Sub
 End Class

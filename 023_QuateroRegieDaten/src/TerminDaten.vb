@@ -34,10 +34,10 @@ Public Class TerminDaten
             ' This always yields two characters. For example, "7" gives 107, which becomes "07".
             ' An empty or zero value gives "00". Only the last two digits are kept, so 105 gives
             ' 205, which becomes "05".
-            Return Right(CStr(UtilInt.NZ(m_LfdNr) + 100), 2)
+            Return UtilString.Right(CStr(UtilInt.NZ(m_LfdNr) + 100), 2)
         End Get
         Set(AuftragsNr As String)
-            m_LfdNr = Right(CStr(UtilInt.NZ(AuftragsNr) + 100), 2)
+            m_LfdNr = UtilString.Right(CStr(UtilInt.NZ(AuftragsNr) + 100), 2)
         End Set
     End Property
     Public Property Monteur As String = ""
@@ -148,7 +148,7 @@ Public Class TerminDaten
         oDaten.TermineLöschen(AlleTermine)
     End Sub
 
-    Public Sub Schreiben(GeräteNummer As Integer, AnMobilesGerätGesendet As Boolean)
+    Public Sub Schreiben(GeräteNummer As Integer, Optional AnMobilesGerätGesendet As Boolean = False)
         ' Nothing is written unless both key parts are non-empty.
         If Not IsStringLeer(Nummer) AndAlso Not IsStringLeer(LfdNr) Then
             Dim SQLData

@@ -11,7 +11,7 @@ Public Class UGLDatenVerarbeiten_NoteBook
 
     Private Sub UGLDateiWählen()
         Dim UGLDateiAuswahl = New QUATERO.GC_Dateien.UGLDateiAuswahl
-        If VorgabenVerwalten.globalVorgaben.ABA_AktuellerStandort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.Online Then
+        If VorgabenVerwalten.globalVorgaben.ABA_AktuellerStandort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.Cloud Then
             UGLDateiAuswahl.GleichOnlineGehen = True
             UGLDateiAuswahl.NurOnlineMöglich = True
             UGLDateiAuswahl.ShowDialog()
@@ -37,7 +37,7 @@ Public Class UGLDatenVerarbeiten_NoteBook
                     FileIO.FileSystem.CopyFile(CStr(x("Dateiname")), strToPath)
                     ' The source is deleted only after the copy succeeds, completing the move.
                     Kill(CStr(x("Dateiname")))
-                    Dim oWK As EvrovanWarenKorb = New EvrovanWarenKorb(WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.Online)
+                    Dim oWK As EvrovanWarenKorb = New EvrovanWarenKorb(WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.Cloud)
                     Dim oAuftragsdaten As EvrovanWarenKorb.AuftragsDaten = New EvrovanWarenKorb.AuftragsDaten(oWK)
                     If oAuftragsdaten.Get_UGLDaten(VorgangsNummer, UtilString.NZ(x("URL"), ""), UtilString.GetFileName(UtilString.NZ(x("DateiName"), "")), UtilInt.NZ(x("Groesse"), 0)) Then
                     End If

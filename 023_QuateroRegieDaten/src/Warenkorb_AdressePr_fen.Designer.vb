@@ -102,7 +102,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxEmail_B.EvrovanDataBoundProzentBox = False
         Me.tbxEmail_B.EvrovanFormatEnabled = False
         Me.tbxEmail_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxEmail_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxEmail_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxEmail_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxEmail_B.EvrovanOnFocusTextSelected = False
         Me.tbxEmail_B.EvrovanProzentAusgabeAktivieren = False
@@ -122,7 +122,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxOrt_B.EvrovanDataBoundProzentBox = False
         Me.tbxOrt_B.EvrovanFormatEnabled = False
         Me.tbxOrt_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxOrt_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxOrt_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxOrt_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxOrt_B.EvrovanOnFocusTextSelected = False
         Me.tbxOrt_B.EvrovanProzentAusgabeAktivieren = False
@@ -141,7 +141,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxTelefon_B.EvrovanDataBoundProzentBox = False
         Me.tbxTelefon_B.EvrovanFormatEnabled = False
         Me.tbxTelefon_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxTelefon_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxTelefon_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxTelefon_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxTelefon_B.EvrovanOnFocusTextSelected = False
         Me.tbxTelefon_B.EvrovanProzentAusgabeAktivieren = False
@@ -161,7 +161,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxPLZ_B.EvrovanDataBoundProzentBox = False
         Me.tbxPLZ_B.EvrovanFormatEnabled = False
         Me.tbxPLZ_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxPLZ_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxPLZ_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxPLZ_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxPLZ_B.EvrovanOnFocusTextSelected = False
         Me.tbxPLZ_B.EvrovanProzentAusgabeAktivieren = False
@@ -181,7 +181,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxLand_B.EvrovanDataBoundProzentBox = False
         Me.tbxLand_B.EvrovanFormatEnabled = False
         Me.tbxLand_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxLand_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxLand_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxLand_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxLand_B.EvrovanOnFocusTextSelected = False
         Me.tbxLand_B.EvrovanProzentAusgabeAktivieren = False
@@ -201,7 +201,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxStraße_B.EvrovanDataBoundProzentBox = False
         Me.tbxStraße_B.EvrovanFormatEnabled = False
         Me.tbxStraße_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxStraße_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxStraße_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxStraße_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxStraße_B.EvrovanOnFocusTextSelected = False
         Me.tbxStraße_B.EvrovanProzentAusgabeAktivieren = False
@@ -221,7 +221,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxName3_B.EvrovanDataBoundProzentBox = False
         Me.tbxName3_B.EvrovanFormatEnabled = False
         Me.tbxName3_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxName3_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxName3_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxName3_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxName3_B.EvrovanOnFocusTextSelected = False
         Me.tbxName3_B.EvrovanProzentAusgabeAktivieren = False
@@ -241,7 +241,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxAnrede_B.EvrovanDataBoundProzentBox = False
         Me.tbxAnrede_B.EvrovanFormatEnabled = False
         Me.tbxAnrede_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxAnrede_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxAnrede_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxAnrede_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxAnrede_B.EvrovanOnFocusTextSelected = False
         Me.tbxAnrede_B.EvrovanProzentAusgabeAktivieren = False
@@ -294,7 +294,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxFax_B.EvrovanDataBoundProzentBox = False
         Me.tbxFax_B.EvrovanFormatEnabled = False
         Me.tbxFax_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxFax_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxFax_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxFax_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxFax_B.EvrovanOnFocusTextSelected = False
         Me.tbxFax_B.EvrovanProzentAusgabeAktivieren = False
@@ -323,7 +323,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxHandy_B.EvrovanDataBoundProzentBox = False
         Me.tbxHandy_B.EvrovanFormatEnabled = False
         Me.tbxHandy_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxHandy_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxHandy_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxHandy_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxHandy_B.EvrovanOnFocusTextSelected = False
         Me.tbxHandy_B.EvrovanProzentAusgabeAktivieren = False
@@ -438,7 +438,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxKundennummer_B.EvrovanDataBoundProzentBox = False
         Me.tbxKundennummer_B.EvrovanFormatEnabled = False
         Me.tbxKundennummer_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxKundennummer_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxKundennummer_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxKundennummer_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxKundennummer_B.EvrovanOnFocusTextSelected = False
         Me.tbxKundennummer_B.EvrovanProzentAusgabeAktivieren = False
@@ -458,7 +458,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxName2_B.EvrovanDataBoundProzentBox = False
         Me.tbxName2_B.EvrovanFormatEnabled = False
         Me.tbxName2_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxName2_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxName2_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxName2_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxName2_B.EvrovanOnFocusTextSelected = False
         Me.tbxName2_B.EvrovanProzentAusgabeAktivieren = False
@@ -478,7 +478,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxName1_B.EvrovanDataBoundProzentBox = False
         Me.tbxName1_B.EvrovanFormatEnabled = False
         Me.tbxName1_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxName1_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxName1_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxName1_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxName1_B.EvrovanOnFocusTextSelected = False
         Me.tbxName1_B.EvrovanProzentAusgabeAktivieren = False
@@ -540,7 +540,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxEmail.EvrovanDataBoundProzentBox = False
         Me.tbxEmail.EvrovanFormatEnabled = False
         Me.tbxEmail.EvrovanFormatString = "#,##0.00"
-        Me.tbxEmail.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxEmail.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxEmail.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxEmail.EvrovanOnFocusTextSelected = False
         Me.tbxEmail.EvrovanProzentAusgabeAktivieren = False
@@ -563,7 +563,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxOrt.EvrovanDataBoundProzentBox = False
         Me.tbxOrt.EvrovanFormatEnabled = False
         Me.tbxOrt.EvrovanFormatString = "#,##0.00"
-        Me.tbxOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxOrt.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxOrt.EvrovanOnFocusTextSelected = False
         Me.tbxOrt.EvrovanProzentAusgabeAktivieren = False
@@ -582,7 +582,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxTelefon.EvrovanDataBoundProzentBox = False
         Me.tbxTelefon.EvrovanFormatEnabled = False
         Me.tbxTelefon.EvrovanFormatString = "#,##0.00"
-        Me.tbxTelefon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxTelefon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxTelefon.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxTelefon.EvrovanOnFocusTextSelected = False
         Me.tbxTelefon.EvrovanProzentAusgabeAktivieren = False
@@ -603,7 +603,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxPLZ.EvrovanDataBoundProzentBox = False
         Me.tbxPLZ.EvrovanFormatEnabled = False
         Me.tbxPLZ.EvrovanFormatString = "#,##0.00"
-        Me.tbxPLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxPLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxPLZ.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxPLZ.EvrovanOnFocusTextSelected = False
         Me.tbxPLZ.EvrovanProzentAusgabeAktivieren = False
@@ -624,7 +624,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxLand.EvrovanDataBoundProzentBox = False
         Me.tbxLand.EvrovanFormatEnabled = False
         Me.tbxLand.EvrovanFormatString = "#,##0.00"
-        Me.tbxLand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxLand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxLand.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxLand.EvrovanOnFocusTextSelected = False
         Me.tbxLand.EvrovanProzentAusgabeAktivieren = False
@@ -647,7 +647,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxStraße.EvrovanDataBoundProzentBox = False
         Me.tbxStraße.EvrovanFormatEnabled = False
         Me.tbxStraße.EvrovanFormatString = "#,##0.00"
-        Me.tbxStraße.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxStraße.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxStraße.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxStraße.EvrovanOnFocusTextSelected = False
         Me.tbxStraße.EvrovanProzentAusgabeAktivieren = False
@@ -670,7 +670,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxName3.EvrovanDataBoundProzentBox = False
         Me.tbxName3.EvrovanFormatEnabled = False
         Me.tbxName3.EvrovanFormatString = "#,##0.00"
-        Me.tbxName3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxName3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxName3.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxName3.EvrovanOnFocusTextSelected = False
         Me.tbxName3.EvrovanProzentAusgabeAktivieren = False
@@ -693,7 +693,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxAnrede.EvrovanDataBoundProzentBox = False
         Me.tbxAnrede.EvrovanFormatEnabled = False
         Me.tbxAnrede.EvrovanFormatString = "#,##0.00"
-        Me.tbxAnrede.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxAnrede.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxAnrede.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxAnrede.EvrovanOnFocusTextSelected = False
         Me.tbxAnrede.EvrovanProzentAusgabeAktivieren = False
@@ -716,7 +716,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxName2.EvrovanDataBoundProzentBox = False
         Me.tbxName2.EvrovanFormatEnabled = False
         Me.tbxName2.EvrovanFormatString = "#,##0.00"
-        Me.tbxName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxName2.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxName2.EvrovanOnFocusTextSelected = False
         Me.tbxName2.EvrovanProzentAusgabeAktivieren = False
@@ -739,7 +739,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxName1.EvrovanDataBoundProzentBox = False
         Me.tbxName1.EvrovanFormatEnabled = False
         Me.tbxName1.EvrovanFormatString = "#,##0.00"
-        Me.tbxName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxName1.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxName1.EvrovanOnFocusTextSelected = False
         Me.tbxName1.EvrovanProzentAusgabeAktivieren = False
@@ -762,7 +762,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxSuchname.EvrovanDataBoundProzentBox = False
         Me.tbxSuchname.EvrovanFormatEnabled = False
         Me.tbxSuchname.EvrovanFormatString = "#,##0.00"
-        Me.tbxSuchname.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxSuchname.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxSuchname.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxSuchname.EvrovanOnFocusTextSelected = False
         Me.tbxSuchname.EvrovanProzentAusgabeAktivieren = False
@@ -783,7 +783,7 @@ Partial Class Warenkorb_AdressePrüfen
         Me.tbxKundenNummer.EvrovanDataBoundProzentBox = False
         Me.tbxKundenNummer.EvrovanFormatEnabled = False
         Me.tbxKundenNummer.EvrovanFormatString = "#,##0.00"
-        Me.tbxKundenNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Preis
+        Me.tbxKundenNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxKundenNummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxKundenNummer.EvrovanOnFocusTextSelected = False
         Me.tbxKundenNummer.EvrovanProzentAusgabeAktivieren = False
