@@ -2,7 +2,7 @@
 ''' The filter of the debtors' open-item list (procedure GetDebitoren_OPListe): "##" in a text
 ''' field leaves that field out of the search.
 ''' </summary>
-Public Class DebiGetOPFilter
+Partial Public Class DebiGetOPFilter
     Public Property Art As DebiRechArt = DebiRechArt.Alle
     Public Property Grp As DebiGruppierung = DebiGruppierung.RechNr
     Public Property KdName As String = "##"

@@ -57,7 +57,7 @@ Public Class DebiFilter
     ''' </summary>
     Private m_Fällig As Boolean = False
     Private m_BisFälligDatum As DateTime = New DateTime(2999, 12, 31)
-    Private m_RechnungsArt As DebiRechArt = (DebiRechArt.Positions)
+    Private m_RechnungsArt As DebiRechArt = (DebiRechArt.Alle)
     ''' <summary>
     ''' Byte keeps the value within 0 to 255; converting a larger number to Byte throws
     ''' OverflowException before the setter is reached.

@@ -743,7 +743,7 @@ Public Class Debitor
     End Function
 
     Public Shared Function Suchen() As Debitor
-        Return Suchen("", Allgemein.DebiRechArt.Schlussrechnung)
+        Return Suchen("", Allgemein.DebiRechArt.Offen)
     End Function
 
     'Findet einen Debitor.. zeigt alle offenen Debitoren an und in der ersten Spalte sucht er

@@ -85,7 +85,7 @@ Partial Public Class Debiuebersicht
                 Dim FilterArt As Integer = Quatero.Basis.Registry.RegistryInt.GetSetting(Registry.RegistrySection.Debitoren, "DebiVerw_UebersichtAnsichtOption", 1)
                 If FilterArt = 1 Then
                     ' erstmal mit Filter starten
-                    m_Filter = New DebiGetOPFilter(DebiRechArt.Rechnung)
+                    m_Filter = New DebiGetOPFilter(DebiRechArt.Offen)
                 ElseIf FilterArt = 2 Then
                     ' Nothing is passed as the default, so without a saved filter the list starts
                     ' unfiltered, as in the last branch.

@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-Public Class EvrovanSqlCommandBuilder
+Partial Public Class EvrovanSqlCommandBuilder
     Private strTable As String
     Private objCmd As New Data.SqlClient.SqlCommand
     Private objColSpezInsert As New Collection
