@@ -25,6 +25,21 @@ Public Class ELSPosition
     Public Property OptionaleWerte As clsBWAOptionaleWerteCollection
     ''' <summary>The pickup name of a shop order, sent as the order marker (1003).</summary>
     Public Property Abholername As String = ""
+    ''' <summary>
+    ''' Batch quantity and return right (quantity, last date): the record layout holds no place
+    ''' for them, so they stay empty (0, and 1/1/1900 as the order rows write "no date").
+    ''' </summary>
+    Public Property MengePartie As Double
+    Public Property Remittierbar As Double
+    Public Property RemittierbarBis As Date = #1/1/1900#
+
+    ''' <summary>The report number (64-66); an optional value 1023 overrides it, as in the ELS import.</summary>
+    Public ReadOnly Property Meldenummer As String
+        Get
+            If OptionaleWerte.Contains("K1023") Then Return OptionaleWerte.Item("1023").Wert
+            Return Rueckmeldung
+        End Get
+    End Property
 
     Public ReadOnly Property IsLieferSatz As Boolean
         Get

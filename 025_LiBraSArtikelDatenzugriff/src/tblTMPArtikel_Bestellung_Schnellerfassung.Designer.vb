@@ -183,6 +183,8 @@ Partial Public Class tblTMPArtikel_Bestellung_Schnellerfassung
         
         Private columnMatchcode As System.Data.DataColumn
         
+        Private columnTitel As System.Data.DataColumn
+        
         Private columnRabatt As System.Data.DataColumn
         
         Private columnNettoEK As System.Data.DataColumn
@@ -238,8 +240,6 @@ Partial Public Class tblTMPArtikel_Bestellung_Schnellerfassung
         Private columnVerlag As System.Data.DataColumn
         
         Private columnVerkehrsNr_Absender As System.Data.DataColumn
-        
-        Private columnTitel As System.Data.DataColumn
         
         Private columnMengeGeliefert As System.Data.DataColumn
         
@@ -321,6 +321,12 @@ Partial Public Class tblTMPArtikel_Bestellung_Schnellerfassung
         Public ReadOnly Property MatchcodeColumn() As System.Data.DataColumn
             Get
                 Return Me.columnMatchcode
+            End Get
+        End Property
+        
+        Public ReadOnly Property TitelColumn() As System.Data.DataColumn
+            Get
+                Return Me.columnTitel
             End Get
         End Property
         
@@ -492,12 +498,6 @@ Partial Public Class tblTMPArtikel_Bestellung_Schnellerfassung
             End Get
         End Property
         
-        Public ReadOnly Property TitelColumn() As System.Data.DataColumn
-            Get
-                Return Me.columnTitel
-            End Get
-        End Property
-        
         Public ReadOnly Property MengeGeliefertColumn() As System.Data.DataColumn
             Get
                 Return Me.columnMengeGeliefert
@@ -559,6 +559,7 @@ Partial Public Class tblTMPArtikel_Bestellung_Schnellerfassung
                     ByVal Menge As Double,  _
                     ByVal ISBN As String,  _
                     ByVal Matchcode As String,  _
+                    ByVal Titel As String,  _
                     ByVal Rabatt As Double,  _
                     ByVal NettoEK As Double,  _
                     ByVal BruttoEK As Double,  _
@@ -587,7 +588,6 @@ Partial Public Class tblTMPArtikel_Bestellung_Schnellerfassung
                     ByVal Abholdatum As Date,  _
                     ByVal Verlag As String,  _
                     ByVal VerkehrsNr_Absender As String,  _
-                    ByVal Titel As String,  _
                     ByVal MengeGeliefert As Double,  _
                     ByVal MWSTSatz As Double,  _
                     ByVal BestellNr As String,  _
@@ -595,7 +595,7 @@ Partial Public Class tblTMPArtikel_Bestellung_Schnellerfassung
                     ByVal BratavanNr As String,  _
                     ByVal BestellDatum As Date) As TMPArtikel_Bestellung_SchnellerfassungRow
             Dim rowTMPArtikel_Bestellung_SchnellerfassungRow As TMPArtikel_Bestellung_SchnellerfassungRow = CType(Me.NewRow,TMPArtikel_Bestellung_SchnellerfassungRow)
-            rowTMPArtikel_Bestellung_SchnellerfassungRow.ItemArray = New Object() {ProgID, LfdNr, Artikelident, Menge, ISBN, Matchcode, Rabatt, NettoEK, BruttoEK, VK, MWST, LieferantNr, MinBestand, MaxBestand, Warengruppe, WarGrIndex, Partie, RRDatum, RRMenge, Meldenummer, LSNr, LSNr_PosNr, BestVorgangNr, BestLfdNr, VK_blockieren, Warengruppe_blockieren, Matchcode_blockieren, Referenznummer, EigeneArtikelNummer, verarbeiten, ZuvielGelieferteAuchBuchen, Abholdatum, Verlag, VerkehrsNr_Absender, Titel, MengeGeliefert, MWSTSatz, BestellNr, KNVNr, BratavanNr, BestellDatum}
+            rowTMPArtikel_Bestellung_SchnellerfassungRow.ItemArray = New Object() {ProgID, LfdNr, Artikelident, Menge, ISBN, Matchcode, Titel, Rabatt, NettoEK, BruttoEK, VK, MWST, LieferantNr, MinBestand, MaxBestand, Warengruppe, WarGrIndex, Partie, RRDatum, RRMenge, Meldenummer, LSNr, LSNr_PosNr, BestVorgangNr, BestLfdNr, VK_blockieren, Warengruppe_blockieren, Matchcode_blockieren, Referenznummer, EigeneArtikelNummer, verarbeiten, ZuvielGelieferteAuchBuchen, Abholdatum, Verlag, VerkehrsNr_Absender, MengeGeliefert, MWSTSatz, BestellNr, KNVNr, BratavanNr, BestellDatum}
             Me.Rows.Add(rowTMPArtikel_Bestellung_SchnellerfassungRow)
             Return rowTMPArtikel_Bestellung_SchnellerfassungRow
         End Function
@@ -621,6 +621,7 @@ Partial Public Class tblTMPArtikel_Bestellung_Schnellerfassung
             Me.columnMenge = Me.Columns("Menge")
             Me.columnISBN = Me.Columns("ISBN")
             Me.columnMatchcode = Me.Columns("Matchcode")
+            Me.columnTitel = Me.Columns("Titel")
             Me.columnRabatt = Me.Columns("Rabatt")
             Me.columnNettoEK = Me.Columns("NettoEK")
             Me.columnBruttoEK = Me.Columns("BruttoEK")
@@ -649,7 +650,6 @@ Partial Public Class tblTMPArtikel_Bestellung_Schnellerfassung
             Me.columnAbholdatum = Me.Columns("Abholdatum")
             Me.columnVerlag = Me.Columns("Verlag")
             Me.columnVerkehrsNr_Absender = Me.Columns("VerkehrsNr_Absender")
-            Me.columnTitel = Me.Columns("Titel")
             Me.columnMengeGeliefert = Me.Columns("MengeGeliefert")
             Me.columnMWSTSatz = Me.Columns("MWSTSatz")
             Me.columnBestellNr = Me.Columns("BestellNr")
@@ -671,6 +671,8 @@ Partial Public Class tblTMPArtikel_Bestellung_Schnellerfassung
             Me.Columns.Add(Me.columnISBN)
             Me.columnMatchcode = New System.Data.DataColumn("Matchcode", GetType(String), Nothing, System.Data.MappingType.Element)
             Me.Columns.Add(Me.columnMatchcode)
+            Me.columnTitel = New System.Data.DataColumn("Titel", GetType(String), Nothing, System.Data.MappingType.Element)
+            Me.Columns.Add(Me.columnTitel)
             Me.columnRabatt = New System.Data.DataColumn("Rabatt", GetType(Double), Nothing, System.Data.MappingType.Element)
             Me.Columns.Add(Me.columnRabatt)
             Me.columnNettoEK = New System.Data.DataColumn("NettoEK", GetType(Double), Nothing, System.Data.MappingType.Element)
@@ -727,8 +729,6 @@ Partial Public Class tblTMPArtikel_Bestellung_Schnellerfassung
             Me.Columns.Add(Me.columnVerlag)
             Me.columnVerkehrsNr_Absender = New System.Data.DataColumn("VerkehrsNr_Absender", GetType(String), Nothing, System.Data.MappingType.Element)
             Me.Columns.Add(Me.columnVerkehrsNr_Absender)
-            Me.columnTitel = New System.Data.DataColumn("Titel", GetType(String), Nothing, System.Data.MappingType.Element)
-            Me.Columns.Add(Me.columnTitel)
             Me.columnMengeGeliefert = New System.Data.DataColumn("MengeGeliefert", GetType(Double), Nothing, System.Data.MappingType.Element)
             Me.Columns.Add(Me.columnMengeGeliefert)
             Me.columnMWSTSatz = New System.Data.DataColumn("MWSTSatz", GetType(Double), Nothing, System.Data.MappingType.Element)
@@ -874,6 +874,19 @@ Partial Public Class tblTMPArtikel_Bestellung_Schnellerfassung
             End Get
             Set
                 Me(Me.tableTMPArtikel_Bestellung_Schnellerfassung.MatchcodeColumn) = value
+            End Set
+        End Property
+        
+        Public Property Titel() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableTMPArtikel_Bestellung_Schnellerfassung.TitelColumn),String)
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableTMPArtikel_Bestellung_Schnellerfassung.TitelColumn) = value
             End Set
         End Property
         
@@ -1221,19 +1234,6 @@ Partial Public Class tblTMPArtikel_Bestellung_Schnellerfassung
             End Set
         End Property
         
-        Public Property Titel() As String
-            Get
-                Try 
-                    Return CType(Me(Me.tableTMPArtikel_Bestellung_Schnellerfassung.TitelColumn),String)
-                Catch e As System.InvalidCastException
-                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
-                End Try
-            End Get
-            Set
-                Me(Me.tableTMPArtikel_Bestellung_Schnellerfassung.TitelColumn) = value
-            End Set
-        End Property
-        
         Public Property MengeGeliefert() As Double
             Get
                 Try 
@@ -1342,6 +1342,14 @@ Partial Public Class tblTMPArtikel_Bestellung_Schnellerfassung
         
         Public Sub SetMatchcodeNull()
             Me(Me.tableTMPArtikel_Bestellung_Schnellerfassung.MatchcodeColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IsTitelNull() As Boolean
+            Return Me.IsNull(Me.tableTMPArtikel_Bestellung_Schnellerfassung.TitelColumn)
+        End Function
+        
+        Public Sub SetTitelNull()
+            Me(Me.tableTMPArtikel_Bestellung_Schnellerfassung.TitelColumn) = System.Convert.DBNull
         End Sub
         
         Public Function IsRabattNull() As Boolean
@@ -1526,14 +1534,6 @@ Partial Public Class tblTMPArtikel_Bestellung_Schnellerfassung
         
         Public Sub SetVerkehrsNr_AbsenderNull()
             Me(Me.tableTMPArtikel_Bestellung_Schnellerfassung.VerkehrsNr_AbsenderColumn) = System.Convert.DBNull
-        End Sub
-        
-        Public Function IsTitelNull() As Boolean
-            Return Me.IsNull(Me.tableTMPArtikel_Bestellung_Schnellerfassung.TitelColumn)
-        End Function
-        
-        Public Sub SetTitelNull()
-            Me(Me.tableTMPArtikel_Bestellung_Schnellerfassung.TitelColumn) = System.Convert.DBNull
         End Sub
         
         Public Function IsMengeGeliefertNull() As Boolean

@@ -28,13 +28,13 @@ Public Class frmStartScreen
         ' The registry company must be taken from ProgInit before Init runs, because Init and
         ' every later registry read depend on it.
         objPI = New ProgInit(Environment.GetCommandLineArgs)
-        objPI.Softwarehaus = Softwarehaus.Bratavan
+        objPI.Softwarehaus = Quatero.Basis.Datentypen.BaseSoftwarehausOption.Bratavan
         RegistryStr.RegistryFirma = objPI.RegistryFirma
         objPI.Init()
 
         clsDBConnect.ConnectString = Quatero.Basis.Datenbank.SqlConnect.GetConnectionString
         Registry.RegistryStr.RegistryFirma = objPI.RegistryFirma
-        Quatero.Basis.App.Softwarehaus = Quatero.Basis.Softwarehaus.Bratavan
+        Quatero.Basis.App.Softwarehaus = Quatero.Basis.Datentypen.BaseSoftwarehausOption.Bratavan
         ' Anything other than an explicit network mode falls back to single-seat mode, so App.Init
         ' always finds a ProgrammModus.
         If App.ProgrammModus Is Nothing OrElse App.ProgrammModus.ProgrammNetModus <> ProgrammNetModusTyp.Netzwerk Then

@@ -6,6 +6,7 @@ Public Enum BaseSoftwarehausOption
     QuaveTix
     ''' <summary>The book-trade programs (LiBraS, statistics).</summary>
     Belletra
+    Bratavan
 End Enum
 
 Public Interface IProgrammModus
