@@ -2238,3 +2238,79 @@ CREATE TABLE [dbo].[FilialModul2_Filialverbund] (
     PRIMARY KEY ([FilialverbundID])
 );
 GO
+-- Statistik_HandelsSpanne_Verkauf / _Einkauf (Storeds.Get_HandelsSpanne_Verkauf/_Einkauf, clsDaten_HandelsSpanne in
+-- 026, window 034): the trade margin per article over the days @VonDatum to @BisDatum (whole days), for the articles
+-- sold (Verkauf) or bought (Einkauf) in them, within the goods group and group-index ranges ('*' = open).
+-- Sales: till lines (KassenVorgänge, VorgangsArt 1, receipt neither parked nor cancelled; line total Gesamt) and
+-- booked invoices (KleinteilKopf Art 1/3/6 as in 056's SalesCollector, not cancelled; Stueck * VK1); the Verkauf
+-- query takes each channel only when its flag is set (delivery notes are not counted). Purchases: the delivered
+-- order lines (Artikel_LieferantBestellungen_Details by ErledigtDatum; Menge * Einzelpreis less Rabatt %).
+-- DurchEK/DurchVK are the average prices, SpanneFaktor = DurchVK / DurchEK, SpanneProzent = the share of the
+-- average sale price that is margin. @WhereStr is taken and not used.
+CREATE PROCEDURE Statistik_HandelsSpanne_Verkauf @VonDatum DATETIME, @BisDatum DATETIME,
+    @VonWarenGruppenIndex NVARCHAR(50) = '*', @BisWarenGruppenIndex NVARCHAR(50) = '*', @VonWarenGruppe NVARCHAR(50) = '*',
+    @BisWarenGruppe NVARCHAR(50) = '*', @MitKassenUmsatz BIT = 1, @MitRechnungsUmsatz BIT = 1, @MitLieferscheinUmsatz BIT = 0,
+    @WhereStr NVARCHAR(MAX) = ''
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT x.*, x.DurchVK / NULLIF(x.DurchEK, 0) AS SpanneFaktor, (x.DurchVK - x.DurchEK) * 100 / NULLIF(x.DurchVK, 0) AS SpanneProzent
+    FROM (SELECT a.Artikelident AS ArtikelIdent, a.ISBN, a.Matchcode, a.[Letzter EK] AS AktArtikelEK, a.VK AS AktArtikelVK, a.Bestand,
+            a.Warengruppe, w.Bezeichnung AS Warengruppe_Bezeichnung, a.WarGrIndex AS Warengruppe_Index, a.WarGrIndex AS Warengruppe_Index_Bezeichnung,
+            a.LetztEKDatum, a.LetztVKDatum, vk.Umsatz, vk.VKMenge, ek.Einkauf, ek.EKMenge,
+            ek.Einkauf / NULLIF(ek.EKMenge, 0) AS DurchEK, vk.Umsatz / NULLIF(vk.VKMenge, 0) AS DurchVK
+        FROM Artikel a
+        JOIN (SELECT s.ArtikelIdent, SUM(s.Betrag) AS Umsatz, SUM(s.Menge) AS VKMenge
+              FROM (SELECT v.ArtikelIdent, ISNULL(v.Gesamt, 0) AS Betrag, ISNULL(v.Menge, 0) AS Menge
+                    FROM KassenVorgänge v JOIN KassenBelege b ON b.KassenNr = v.KassenNr AND b.BelegNr = v.BelegNr
+                    WHERE @MitKassenUmsatz = 1 AND v.VorgangsArt = 1 AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0
+                      AND b.Datum >= @VonDatum AND b.Datum < DATEADD(day, 1, @BisDatum)
+                    UNION ALL
+                    SELECT e.Artikelnummer, ISNULL(e.Stueck, 0) * ISNULL(e.VK1, 0), ISNULL(e.Stueck, 0)
+                    FROM Kleinteilelemente e JOIN KleinteilKopf k ON k.Nummer = e.KopfNummer
+                    WHERE @MitRechnungsUmsatz = 1 AND k.Inaktiv <> 0 AND k.Art IN (1, 3, 6) AND k.Nummer NOT IN (SELECT Nummer FROM KleinteilKopf_Storno)
+                      AND k.RechungsDatum >= @VonDatum AND k.RechungsDatum < DATEADD(day, 1, @BisDatum)) s
+              GROUP BY s.ArtikelIdent) vk ON vk.ArtikelIdent = a.Artikelident
+        LEFT JOIN (SELECT d.Artikelident, SUM(ISNULL(d.Menge, 0) * ISNULL(d.Einzelpreis, 0) * (100 - ISNULL(d.Rabatt, 0)) / 100) AS Einkauf, SUM(ISNULL(d.Menge, 0)) AS EKMenge
+              FROM Artikel_LieferantBestellungen_Details d
+              WHERE d.ErledigtDatum >= @VonDatum AND d.ErledigtDatum < DATEADD(day, 1, @BisDatum)
+              GROUP BY d.Artikelident) ek ON ek.Artikelident = a.Artikelident
+        LEFT JOIN Warengruppen w ON w.Warengruppe = a.Warengruppe
+        WHERE (@VonWarenGruppe = '*' OR a.Warengruppe >= @VonWarenGruppe) AND (@BisWarenGruppe = '*' OR a.Warengruppe <= @BisWarenGruppe)
+          AND (@VonWarenGruppenIndex = '*' OR a.WarGrIndex >= @VonWarenGruppenIndex) AND (@BisWarenGruppenIndex = '*' OR a.WarGrIndex <= @BisWarenGruppenIndex)) x
+    ORDER BY x.Matchcode
+END
+GO
+CREATE PROCEDURE Statistik_HandelsSpanne_Einkauf @VonDatum DATETIME, @BisDatum DATETIME,
+    @VonWarenGruppenIndex NVARCHAR(50) = '*', @BisWarenGruppenIndex NVARCHAR(50) = '*', @VonWarenGruppe NVARCHAR(50) = '*',
+    @BisWarenGruppe NVARCHAR(50) = '*', @WhereStr NVARCHAR(MAX) = ''
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT x.*, x.DurchVK / NULLIF(x.DurchEK, 0) AS SpanneFaktor, (x.DurchVK - x.DurchEK) * 100 / NULLIF(x.DurchVK, 0) AS SpanneProzent
+    FROM (SELECT a.Artikelident AS ArtikelIdent, a.ISBN, a.Matchcode, a.[Letzter EK] AS AktArtikelEK, a.VK AS AktArtikelVK, a.Bestand,
+            a.Warengruppe, w.Bezeichnung AS Warengruppe_Bezeichnung, a.WarGrIndex AS Warengruppe_Index, a.WarGrIndex AS Warengruppe_Index_Bezeichnung,
+            a.LetztEKDatum, a.LetztVKDatum, vk.Umsatz, vk.VKMenge, ek.Einkauf, ek.EKMenge,
+            ek.Einkauf / NULLIF(ek.EKMenge, 0) AS DurchEK, vk.Umsatz / NULLIF(vk.VKMenge, 0) AS DurchVK
+        FROM Artikel a
+        JOIN (SELECT d.Artikelident, SUM(ISNULL(d.Menge, 0) * ISNULL(d.Einzelpreis, 0) * (100 - ISNULL(d.Rabatt, 0)) / 100) AS Einkauf, SUM(ISNULL(d.Menge, 0)) AS EKMenge
+              FROM Artikel_LieferantBestellungen_Details d
+              WHERE d.ErledigtDatum >= @VonDatum AND d.ErledigtDatum < DATEADD(day, 1, @BisDatum)
+              GROUP BY d.Artikelident) ek ON ek.Artikelident = a.Artikelident
+        LEFT JOIN (SELECT s.ArtikelIdent, SUM(s.Betrag) AS Umsatz, SUM(s.Menge) AS VKMenge
+              FROM (SELECT v.ArtikelIdent, ISNULL(v.Gesamt, 0) AS Betrag, ISNULL(v.Menge, 0) AS Menge
+                    FROM KassenVorgänge v JOIN KassenBelege b ON b.KassenNr = v.KassenNr AND b.BelegNr = v.BelegNr
+                    WHERE v.VorgangsArt = 1 AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0
+                      AND b.Datum >= @VonDatum AND b.Datum < DATEADD(day, 1, @BisDatum)
+                    UNION ALL
+                    SELECT e.Artikelnummer, ISNULL(e.Stueck, 0) * ISNULL(e.VK1, 0), ISNULL(e.Stueck, 0)
+                    FROM Kleinteilelemente e JOIN KleinteilKopf k ON k.Nummer = e.KopfNummer
+                    WHERE k.Inaktiv <> 0 AND k.Art IN (1, 3, 6) AND k.Nummer NOT IN (SELECT Nummer FROM KleinteilKopf_Storno)
+                      AND k.RechungsDatum >= @VonDatum AND k.RechungsDatum < DATEADD(day, 1, @BisDatum)) s
+              GROUP BY s.ArtikelIdent) vk ON vk.ArtikelIdent = a.Artikelident
+        LEFT JOIN Warengruppen w ON w.Warengruppe = a.Warengruppe
+        WHERE (@VonWarenGruppe = '*' OR a.Warengruppe >= @VonWarenGruppe) AND (@BisWarenGruppe = '*' OR a.Warengruppe <= @BisWarenGruppe)
+          AND (@VonWarenGruppenIndex = '*' OR a.WarGrIndex >= @VonWarenGruppenIndex) AND (@BisWarenGruppenIndex = '*' OR a.WarGrIndex <= @BisWarenGruppenIndex)) x
+    ORDER BY x.Matchcode
+END
+GO
