@@ -35,7 +35,7 @@ Public Class evrovanProjektauftragGutschriften
             End If
 
             If Treffer = True Then
-                If EvrovanMsgBox.Show("Die Gutschrift '" & GutschriftNr & "' auch aus den Debitoren löschen?", EvrovanMsgBoxStyle.ZuLöschenOption + EvrovanMsgBoxStyle.YesNo) = EvrovanMsgBoxResult.Yes Then
+                If EvrovanMsgBox.Show("Die Gutschrift '" & GutschriftNr & "' auch aus den Debitoren löschen?", EvrovanMsgBoxStyle.DialogLoeschen) = EvrovanMsgBoxResult.EvrovanYes Then
                     If NeueFinanzmoduleAktiviert() = True Then
                         Deb.Löschen()
                     Else
