@@ -2,7 +2,7 @@
 ''' The filter of the creditors' open-item list: "##" in a text field leaves that field out of the
 ''' search.
 ''' </summary>
-Public Class KrediGetOPFilter
+Partial Public Class KrediGetOPFilter
     Public Property Art As KrediRechArt = KrediRechArt.Alle
     Public Property Grp As KrediGruppierung = KrediGruppierung.alsRechnung
     Public Property LiefName As String = "##"

@@ -19,6 +19,6 @@ Public Class KreditorSuche
 
 End Class
 
-Public Interface IKrediConnectSuche
+Partial Public Interface IKrediConnectSuche
     Function Suchen() As KreditorBase
 End Interface

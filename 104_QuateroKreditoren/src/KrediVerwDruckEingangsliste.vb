@@ -201,47 +201,47 @@ Public Class KrediVerwDruckEingangsliste
         ' If CheckExcel fails, nothing is exported and no message is shown here.
         If xlcon.CheckExcel Then
             Dim FeldFormat As ExcelConFeldFormat
-            FeldFormat = New ExcelConFeldFormat("RechDatum", "dd.MM.yyyy", Quatero.Basis.Datentypen.UtilDatentyp.Datum)
+            FeldFormat = New ExcelConFeldFormat("RechDatum", "dd.MM.yyyy", Quatero.Basis.Datentypen.UtilDatentyp.TypDate)
             FeldFormatColl.Add(FeldFormat)
-            FeldFormat = New ExcelConFeldFormat("ValutaDatum", "dd.MM.yyyy", Quatero.Basis.Datentypen.UtilDatentyp.Datum)
+            FeldFormat = New ExcelConFeldFormat("ValutaDatum", "dd.MM.yyyy", Quatero.Basis.Datentypen.UtilDatentyp.TypDate)
             FeldFormatColl.Add(FeldFormat)
-            FeldFormat = New ExcelConFeldFormat("ZahlDatum", "dd.MM.yyyy", Quatero.Basis.Datentypen.UtilDatentyp.Datum)
+            FeldFormat = New ExcelConFeldFormat("ZahlDatum", "dd.MM.yyyy", Quatero.Basis.Datentypen.UtilDatentyp.TypDate)
             FeldFormatColl.Add(FeldFormat)
-            FeldFormat = New ExcelConFeldFormat("ZahlungsZiel", "dd.MM.yyyy", Quatero.Basis.Datentypen.UtilDatentyp.Datum)
+            FeldFormat = New ExcelConFeldFormat("ZahlungsZiel", "dd.MM.yyyy", Quatero.Basis.Datentypen.UtilDatentyp.TypDate)
             FeldFormatColl.Add(FeldFormat)
-            FeldFormat = New ExcelConFeldFormat("LiefNr", "#0", Quatero.Basis.Datentypen.UtilDatentyp.Ganzzahl)
+            FeldFormat = New ExcelConFeldFormat("LiefNr", "#0", Quatero.Basis.Datentypen.UtilDatentyp.TypInteger)
             FeldFormatColl.Add(FeldFormat)
-            FeldFormat = New ExcelConFeldFormat("LiefName", "", Quatero.Basis.Datentypen.UtilDatentyp.Text)
+            FeldFormat = New ExcelConFeldFormat("LiefName", "", Quatero.Basis.Datentypen.UtilDatentyp.TypString)
             FeldFormatColl.Add(FeldFormat)
-            FeldFormat = New ExcelConFeldFormat("RechNr", "", Quatero.Basis.Datentypen.UtilDatentyp.Text)
+            FeldFormat = New ExcelConFeldFormat("RechNr", "", Quatero.Basis.Datentypen.UtilDatentyp.TypString)
             FeldFormatColl.Add(FeldFormat)
-            FeldFormat = New ExcelConFeldFormat("BelegNr", "", Quatero.Basis.Datentypen.UtilDatentyp.Text)
+            FeldFormat = New ExcelConFeldFormat("BelegNr", "", Quatero.Basis.Datentypen.UtilDatentyp.TypString)
             FeldFormatColl.Add(FeldFormat)
-            FeldFormat = New ExcelConFeldFormat("Gegenkonto", "", Quatero.Basis.Datentypen.UtilDatentyp.Text)
+            FeldFormat = New ExcelConFeldFormat("Gegenkonto", "", Quatero.Basis.Datentypen.UtilDatentyp.TypString)
             FeldFormatColl.Add(FeldFormat)
-            FeldFormat = New ExcelConFeldFormat("Konto", "", Quatero.Basis.Datentypen.UtilDatentyp.Text)
+            FeldFormat = New ExcelConFeldFormat("Konto", "", Quatero.Basis.Datentypen.UtilDatentyp.TypString)
             FeldFormatColl.Add(FeldFormat)
-            FeldFormat = New ExcelConFeldFormat("Kostenstelle", "", Quatero.Basis.Datentypen.UtilDatentyp.Text)
+            FeldFormat = New ExcelConFeldFormat("Kostenstelle", "", Quatero.Basis.Datentypen.UtilDatentyp.TypString)
             FeldFormatColl.Add(FeldFormat)
-            FeldFormat = New ExcelConFeldFormat("Kommission", "", Quatero.Basis.Datentypen.UtilDatentyp.Text)
+            FeldFormat = New ExcelConFeldFormat("Kommission", "", Quatero.Basis.Datentypen.UtilDatentyp.TypString)
             FeldFormatColl.Add(FeldFormat)
-            FeldFormat = New ExcelConFeldFormat("RechBetrag", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.Geldbetrag)
+            FeldFormat = New ExcelConFeldFormat("RechBetrag", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.TypDouble)
             FeldFormatColl.Add(FeldFormat)
-            FeldFormat = New ExcelConFeldFormat("RechBetragNetto", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.Geldbetrag)
+            FeldFormat = New ExcelConFeldFormat("RechBetragNetto", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.TypDouble)
             FeldFormatColl.Add(FeldFormat)
-            FeldFormat = New ExcelConFeldFormat("UST", "#0", Quatero.Basis.Datentypen.UtilDatentyp.Numerisch)
+            FeldFormat = New ExcelConFeldFormat("UST", "#0", Quatero.Basis.Datentypen.UtilDatentyp.TypDouble)
             FeldFormatColl.Add(FeldFormat)
-            FeldFormat = New ExcelConFeldFormat("USTBetrag", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.Geldbetrag)
+            FeldFormat = New ExcelConFeldFormat("USTBetrag", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.TypDouble)
             FeldFormatColl.Add(FeldFormat)
-            FeldFormat = New ExcelConFeldFormat("ZahlungBisher", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.Geldbetrag)
+            FeldFormat = New ExcelConFeldFormat("ZahlungBisher", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.TypDouble)
             FeldFormatColl.Add(FeldFormat)
-            FeldFormat = New ExcelConFeldFormat("Skonto", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.Geldbetrag)
+            FeldFormat = New ExcelConFeldFormat("Skonto", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.TypDouble)
             FeldFormatColl.Add(FeldFormat)
-            FeldFormat = New ExcelConFeldFormat("Minderung", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.Geldbetrag)
+            FeldFormat = New ExcelConFeldFormat("Minderung", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.TypDouble)
             FeldFormatColl.Add(FeldFormat)
-            FeldFormat = New ExcelConFeldFormat("Gutschrift", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.Geldbetrag)
+            FeldFormat = New ExcelConFeldFormat("Gutschrift", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.TypDouble)
             FeldFormatColl.Add(FeldFormat)
-            FeldFormat = New ExcelConFeldFormat("OPBetrag", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.Geldbetrag)
+            FeldFormat = New ExcelConFeldFormat("OPBetrag", "#,##0.00", Quatero.Basis.Datentypen.UtilDatentyp.TypDouble)
             FeldFormatColl.Add(FeldFormat)
             xlcon.FeldFormatColl = FeldFormatColl
 
@@ -323,16 +323,16 @@ Public Class KrediVerwDruckEingangsliste
                 grdAuswahl.SetColumnFormat("ValutaDatum", EvrovanDataGridViewColumnFormat.Datum)
                 grdAuswahl.SetColumnFormat("ZahlDatum", EvrovanDataGridViewColumnFormat.Datum)
 
-                grdAuswahl.SetColumnFormat("RechBetrag", EvrovanDataGridViewColumnFormat.Geldbetrag)
-                grdAuswahl.SetColumnFormat("RechBetragNetto", EvrovanDataGridViewColumnFormat.Geldbetrag)
-                grdAuswahl.SetColumnFormat("USTBetrag", EvrovanDataGridViewColumnFormat.Geldbetrag)
-                grdAuswahl.SetColumnFormat("ZahlungBisher", EvrovanDataGridViewColumnFormat.Geldbetrag)
-                grdAuswahl.SetColumnFormat("Skonto", EvrovanDataGridViewColumnFormat.Geldbetrag)
-                grdAuswahl.SetColumnFormat("Minderung", EvrovanDataGridViewColumnFormat.Geldbetrag)
-                grdAuswahl.SetColumnFormat("Gutschrift", EvrovanDataGridViewColumnFormat.Geldbetrag)
-                grdAuswahl.SetColumnFormat("OPBetrag", EvrovanDataGridViewColumnFormat.Geldbetrag)
+                grdAuswahl.SetColumnFormat("RechBetrag", EvrovanDataGridViewColumnFormat.Betrag)
+                grdAuswahl.SetColumnFormat("RechBetragNetto", EvrovanDataGridViewColumnFormat.Betrag)
+                grdAuswahl.SetColumnFormat("USTBetrag", EvrovanDataGridViewColumnFormat.Betrag)
+                grdAuswahl.SetColumnFormat("ZahlungBisher", EvrovanDataGridViewColumnFormat.Betrag)
+                grdAuswahl.SetColumnFormat("Skonto", EvrovanDataGridViewColumnFormat.Betrag)
+                grdAuswahl.SetColumnFormat("Minderung", EvrovanDataGridViewColumnFormat.Betrag)
+                grdAuswahl.SetColumnFormat("Gutschrift", EvrovanDataGridViewColumnFormat.Betrag)
+                grdAuswahl.SetColumnFormat("OPBetrag", EvrovanDataGridViewColumnFormat.Betrag)
 
-                grdAuswahl.SetColumnFormat("Auswahl", EvrovanDataGridViewColumnFormat.Check)
+                grdAuswahl.SetColumnFormat("Auswahl", EvrovanDataGridViewColumnFormat.AuswahlFeld)
 
                 ' All columns are made read-only first; only the tick column is then reopened for
                 ' editing.
@@ -452,7 +452,7 @@ Public Class KrediVerwDruckEingangsliste
         If AnzahlSätze > 100 Then
             ' Only Yes continues; any other answer cancels the print.
             If EvrovanMsgBox.Show("Sie beabsichtigen " & AnzahlSätze & " Datensätze zu Drucken." & Chr(13) & Chr(10) & _
-                                         "Dies kann einige Zeit in anspruch nehmen!", CType(2214, EvrovanMsgBoxStyle), Befehl, "Abbrechen", "KrediVerwDruck", "VieleSätze", "Hinweis") <> EvrovanMsgBoxResult.Yes Then
+                                         "Dies kann einige Zeit in anspruch nehmen!", CType(2214, EvrovanMsgBoxStyle), Befehl, "Abbrechen", "KrediVerwDruck", "VieleSätze", "Hinweis") <> EvrovanMsgBoxResult.EvrovanYes Then
                 Return False
             End If
         End If

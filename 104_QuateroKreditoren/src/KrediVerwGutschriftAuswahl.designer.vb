@@ -223,7 +223,7 @@ Partial Class KrediVerwGutschriftAuswahl
         Me.txtSkonto.EvrovanDataBoundProzentBox = False
         Me.txtSkonto.EvrovanFormatEnabled = True
         Me.txtSkonto.EvrovanFormatString = "#,##0.00"
-        Me.txtSkonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Number
+        Me.txtSkonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSkonto.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSkonto.EvrovanOnFocusTextSelected = False
         Me.txtSkonto.EvrovanProzentAusgabeAktivieren = False
@@ -259,7 +259,7 @@ Partial Class KrediVerwGutschriftAuswahl
         Me.txtGutschriftSkonto.EvrovanDataBoundProzentBox = False
         Me.txtGutschriftSkonto.EvrovanFormatEnabled = True
         Me.txtGutschriftSkonto.EvrovanFormatString = "#,##0.00"
-        Me.txtGutschriftSkonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Number
+        Me.txtGutschriftSkonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtGutschriftSkonto.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGutschriftSkonto.EvrovanOnFocusTextSelected = False
         Me.txtGutschriftSkonto.EvrovanProzentAusgabeAktivieren = False
@@ -304,7 +304,7 @@ Partial Class KrediVerwGutschriftAuswahl
         Me.txtRest.EvrovanDataBoundProzentBox = False
         Me.txtRest.EvrovanFormatEnabled = True
         Me.txtRest.EvrovanFormatString = "#,##0.00"
-        Me.txtRest.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Number
+        Me.txtRest.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRest.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRest.EvrovanOnFocusTextSelected = False
         Me.txtRest.EvrovanProzentAusgabeAktivieren = False
@@ -322,7 +322,7 @@ Partial Class KrediVerwGutschriftAuswahl
         Me.txtGutschrift.EvrovanDataBoundProzentBox = False
         Me.txtGutschrift.EvrovanFormatEnabled = True
         Me.txtGutschrift.EvrovanFormatString = "#,##0.00"
-        Me.txtGutschrift.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Number
+        Me.txtGutschrift.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtGutschrift.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGutschrift.EvrovanOnFocusTextSelected = False
         Me.txtGutschrift.EvrovanProzentAusgabeAktivieren = False
@@ -340,7 +340,7 @@ Partial Class KrediVerwGutschriftAuswahl
         Me.txtOPBetrag.EvrovanDataBoundProzentBox = False
         Me.txtOPBetrag.EvrovanFormatEnabled = True
         Me.txtOPBetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtOPBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Number
+        Me.txtOPBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtOPBetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtOPBetrag.EvrovanOnFocusTextSelected = False
         Me.txtOPBetrag.EvrovanProzentAusgabeAktivieren = False
@@ -393,7 +393,7 @@ Partial Class KrediVerwGutschriftAuswahl
         Me.Name = "KrediVerwGutschriftAuswahl"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.Standard
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.Text = "Gutschriften Auswahl"
         Me.TopMost = True
         Me.grpGutschriften.ResumeLayout(False)

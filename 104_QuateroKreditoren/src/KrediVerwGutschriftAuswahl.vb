@@ -80,9 +80,9 @@ Public Class KrediVerwGutschriftAuswahl
         grdAuswahl.Columns("ID").Visible = False
         grdAuswahl.Columns("VerbuchRechNr").Visible = False
         grdAuswahl.Columns("VorgNr").Visible = False
-        grdAuswahl.SetColumnFormat("Auswahl", EvrovanDataGridViewColumnFormat.Boolean)
-        grdAuswahl.SetColumnFormat("VerbuchBetrag", EvrovanDataGridViewColumnFormat.Number)
-        grdAuswahl.SetColumnFormat("GsBetrag", EvrovanDataGridViewColumnFormat.Number)
+        grdAuswahl.SetColumnFormat("Auswahl", EvrovanDataGridViewColumnFormat.AuswahlFeld)
+        grdAuswahl.SetColumnFormat("VerbuchBetrag", EvrovanDataGridViewColumnFormat.Betrag)
+        grdAuswahl.SetColumnFormat("GsBetrag", EvrovanDataGridViewColumnFormat.Betrag)
 
     End Sub
 

@@ -56,7 +56,7 @@ Partial Class KrediVerwLieferscheine
         Me.grdLieferscheine.EvrovanDGVColsNotInvisible = Nothing
         Me.grdLieferscheine.EvrovanDGVEditColumns = Nothing
         Me.grdLieferscheine.EvrovanDGVRegistryKey = "EvrovanForm_EvrovanDataGridView1"
-        Me.grdLieferscheine.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColumnSizeMode
+        Me.grdLieferscheine.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidth
         Me.grdLieferscheine.EvrovanDGVStyle = True
         Me.grdLieferscheine.TabIndex = 1
         '

@@ -27,8 +27,8 @@ Public Class KrediVerwLieferscheine
                                                 " FROM BestellWarenEin WHERE RechnungsNummer='" & Replace(RechNr, "'", "''") & "' GROUP BY BestellWarenEin.KopfNummer, BestellWarenEin.LieferscheinNummer, " & _
                                                 " BestellWarenEin.LieferDatum, BestellWarenEin.RechnungsNummer")
         ' These names must match the column aliases in the SELECT.
-        grdLieferscheine.SetColumnFormat("EK-Preis", Controls.EvrovanDataGridViewColumnFormat.FormatEvrovanColWaehrung)
-        grdLieferscheine.SetColumnFormat("LieferDatum", Controls.EvrovanDataGridViewColumnFormat.FormatEvrovanColDatum)
+        grdLieferscheine.SetColumnFormat("EK-Preis", Quatero.Controls.EvrovanDataGridViewColumnFormat.Betrag)
+        grdLieferscheine.SetColumnFormat("LieferDatum", Quatero.Controls.EvrovanDataGridViewColumnFormat.Datum)
     End Sub
 
 

@@ -130,7 +130,7 @@ Partial Class KrediVerwPositionen
         Me.grdPositionen.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn15)
         Me.grdPositionen.EvrovanDGVEditColumns = Nothing
         Me.grdPositionen.EvrovanDGVRegistryKey = "KrediVerwPositionen_grdPositionen"
-        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.CurrentVisible
+        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndVisible
         Me.grdPositionen.EvrovanDGVStyle = True
         Me.grdPositionen.TabIndex = 1
         '

@@ -32,10 +32,10 @@ Public Class KrediVerwPositionen
         grdPositionen.DataSource = Table
 
         grdPositionen.Columns("ID").Visible = False
-        grdPositionen.SetColumnFormat("Menge", EvrovanDataGridViewColumnFormat.Currency)
-        grdPositionen.SetColumnFormat("Basispreis", EvrovanDataGridViewColumnFormat.Currency)
-        grdPositionen.SetColumnFormat("Nettopreis", EvrovanDataGridViewColumnFormat.Currency)
-        grdPositionen.SetColumnFormat("Gesamt", EvrovanDataGridViewColumnFormat.Currency)
+        grdPositionen.SetColumnFormat("Menge", EvrovanDataGridViewColumnFormat.Betrag)
+        grdPositionen.SetColumnFormat("Basispreis", EvrovanDataGridViewColumnFormat.Betrag)
+        grdPositionen.SetColumnFormat("Nettopreis", EvrovanDataGridViewColumnFormat.Betrag)
+        grdPositionen.SetColumnFormat("Gesamt", EvrovanDataGridViewColumnFormat.Betrag)
 
     End Sub
 

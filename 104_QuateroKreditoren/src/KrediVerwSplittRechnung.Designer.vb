@@ -69,7 +69,7 @@ Partial Class KrediVerwSplittRechnung
         Me.txtRestBetragNetto.EvrovanDataBoundProzentBox = False
         Me.txtRestBetragNetto.EvrovanFormatEnabled = True
         Me.txtRestBetragNetto.EvrovanFormatString = "#,##0.00"
-        Me.txtRestBetragNetto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Currency
+        Me.txtRestBetragNetto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRestBetragNetto.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRestBetragNetto.EvrovanOnFocusTextSelected = False
         Me.txtRestBetragNetto.EvrovanProzentAusgabeAktivieren = False
@@ -88,7 +88,7 @@ Partial Class KrediVerwSplittRechnung
         Me.txtBetragNetto4.EvrovanDataBoundProzentBox = False
         Me.txtBetragNetto4.EvrovanFormatEnabled = True
         Me.txtBetragNetto4.EvrovanFormatString = "#,##0.00"
-        Me.txtBetragNetto4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Currency
+        Me.txtBetragNetto4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBetragNetto4.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetragNetto4.EvrovanOnFocusTextSelected = False
         Me.txtBetragNetto4.EvrovanProzentAusgabeAktivieren = False
@@ -106,7 +106,7 @@ Partial Class KrediVerwSplittRechnung
         Me.txtBetragNetto3.EvrovanDataBoundProzentBox = False
         Me.txtBetragNetto3.EvrovanFormatEnabled = True
         Me.txtBetragNetto3.EvrovanFormatString = "#,##0.00"
-        Me.txtBetragNetto3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Currency
+        Me.txtBetragNetto3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBetragNetto3.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetragNetto3.EvrovanOnFocusTextSelected = False
         Me.txtBetragNetto3.EvrovanProzentAusgabeAktivieren = False
@@ -124,7 +124,7 @@ Partial Class KrediVerwSplittRechnung
         Me.txtBetragNetto2.EvrovanDataBoundProzentBox = False
         Me.txtBetragNetto2.EvrovanFormatEnabled = True
         Me.txtBetragNetto2.EvrovanFormatString = "#,##0.00"
-        Me.txtBetragNetto2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Currency
+        Me.txtBetragNetto2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBetragNetto2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetragNetto2.EvrovanOnFocusTextSelected = False
         Me.txtBetragNetto2.EvrovanProzentAusgabeAktivieren = False
@@ -151,7 +151,7 @@ Partial Class KrediVerwSplittRechnung
         Me.txtBetragNetto1.EvrovanDataBoundProzentBox = False
         Me.txtBetragNetto1.EvrovanFormatEnabled = True
         Me.txtBetragNetto1.EvrovanFormatString = "#,##0.00"
-        Me.txtBetragNetto1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Currency
+        Me.txtBetragNetto1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBetragNetto1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetragNetto1.EvrovanOnFocusTextSelected = False
         Me.txtBetragNetto1.EvrovanProzentAusgabeAktivieren = False
@@ -321,7 +321,7 @@ Partial Class KrediVerwSplittRechnung
         Me.txtRestBetrag.EvrovanDataBoundProzentBox = False
         Me.txtRestBetrag.EvrovanFormatEnabled = True
         Me.txtRestBetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtRestBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Currency
+        Me.txtRestBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRestBetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRestBetrag.EvrovanOnFocusTextSelected = False
         Me.txtRestBetrag.EvrovanProzentAusgabeAktivieren = False
@@ -373,7 +373,7 @@ Partial Class KrediVerwSplittRechnung
         Me.txtBemerkung4.EvrovanDataBoundProzentBox = False
         Me.txtBemerkung4.EvrovanFormatEnabled = False
         Me.txtBemerkung4.EvrovanFormatString = "#,##0.00"
-        Me.txtBemerkung4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Currency
+        Me.txtBemerkung4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBemerkung4.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBemerkung4.EvrovanOnFocusTextSelected = False
         Me.txtBemerkung4.EvrovanProzentAusgabeAktivieren = False
@@ -390,7 +390,7 @@ Partial Class KrediVerwSplittRechnung
         Me.txtBemerkung3.EvrovanDataBoundProzentBox = False
         Me.txtBemerkung3.EvrovanFormatEnabled = False
         Me.txtBemerkung3.EvrovanFormatString = "#,##0.00"
-        Me.txtBemerkung3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Currency
+        Me.txtBemerkung3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBemerkung3.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBemerkung3.EvrovanOnFocusTextSelected = False
         Me.txtBemerkung3.EvrovanProzentAusgabeAktivieren = False
@@ -407,7 +407,7 @@ Partial Class KrediVerwSplittRechnung
         Me.txtBemerkung2.EvrovanDataBoundProzentBox = False
         Me.txtBemerkung2.EvrovanFormatEnabled = False
         Me.txtBemerkung2.EvrovanFormatString = "#,##0.00"
-        Me.txtBemerkung2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Currency
+        Me.txtBemerkung2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBemerkung2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBemerkung2.EvrovanOnFocusTextSelected = False
         Me.txtBemerkung2.EvrovanProzentAusgabeAktivieren = False
@@ -424,7 +424,7 @@ Partial Class KrediVerwSplittRechnung
         Me.txtBemerkung1.EvrovanDataBoundProzentBox = False
         Me.txtBemerkung1.EvrovanFormatEnabled = False
         Me.txtBemerkung1.EvrovanFormatString = "#,##0.00"
-        Me.txtBemerkung1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Currency
+        Me.txtBemerkung1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBemerkung1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBemerkung1.EvrovanOnFocusTextSelected = False
         Me.txtBemerkung1.EvrovanProzentAusgabeAktivieren = False
@@ -450,7 +450,7 @@ Partial Class KrediVerwSplittRechnung
         Me.txtBetrag4.EvrovanDataBoundProzentBox = False
         Me.txtBetrag4.EvrovanFormatEnabled = True
         Me.txtBetrag4.EvrovanFormatString = "#,##0.00"
-        Me.txtBetrag4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Currency
+        Me.txtBetrag4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBetrag4.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetrag4.EvrovanOnFocusTextSelected = False
         Me.txtBetrag4.EvrovanProzentAusgabeAktivieren = False
@@ -501,7 +501,7 @@ Partial Class KrediVerwSplittRechnung
         Me.txtBetrag3.EvrovanDataBoundProzentBox = False
         Me.txtBetrag3.EvrovanFormatEnabled = True
         Me.txtBetrag3.EvrovanFormatString = "#,##0.00"
-        Me.txtBetrag3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Currency
+        Me.txtBetrag3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBetrag3.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetrag3.EvrovanOnFocusTextSelected = False
         Me.txtBetrag3.EvrovanProzentAusgabeAktivieren = False
@@ -552,7 +552,7 @@ Partial Class KrediVerwSplittRechnung
         Me.txtBetrag2.EvrovanDataBoundProzentBox = False
         Me.txtBetrag2.EvrovanFormatEnabled = True
         Me.txtBetrag2.EvrovanFormatString = "#,##0.00"
-        Me.txtBetrag2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Currency
+        Me.txtBetrag2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBetrag2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetrag2.EvrovanOnFocusTextSelected = False
         Me.txtBetrag2.EvrovanProzentAusgabeAktivieren = False
@@ -621,7 +621,7 @@ Partial Class KrediVerwSplittRechnung
         Me.txtBetrag1.EvrovanDataBoundProzentBox = False
         Me.txtBetrag1.EvrovanFormatEnabled = True
         Me.txtBetrag1.EvrovanFormatString = "#,##0.00"
-        Me.txtBetrag1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Currency
+        Me.txtBetrag1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBetrag1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetrag1.EvrovanOnFocusTextSelected = False
         Me.txtBetrag1.EvrovanProzentAusgabeAktivieren = False
@@ -637,7 +637,7 @@ Partial Class KrediVerwSplittRechnung
         Me.btnBuchen.Location = New System.Drawing.Point(497, 148)
         Me.btnBuchen.Name = "btnBuchen"
         Me.btnBuchen.Size = New System.Drawing.Size(105, 32)
-        Me.btnBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnBuchen.EvrovanClickOnEnter = False
         Me.btnBuchen.EvrovanImageKey = Nothing
         Me.btnBuchen.TabIndex = 51

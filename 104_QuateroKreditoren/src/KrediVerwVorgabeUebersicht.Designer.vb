@@ -83,7 +83,7 @@ Partial Class KrediVerwVorgabeUebersicht
         Me.cmbAnsichtOption.VorgabeInfoText = "Legt fest was beim Öffnen der Kreditoren geladen werden soll."
         Me.cmbAnsichtOption.VorgabeKey = "KrediVerw_UebersichtAnsichtOption"
         Me.cmbAnsichtOption.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programm
-        Me.cmbAnsichtOption.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.User
+        Me.cmbAnsichtOption.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label10
         '
@@ -118,7 +118,7 @@ Partial Class KrediVerwVorgabeUebersicht
     "ngezeigt."
         Me.chkLetzteSuchAuswahl.VorgabeKey = "KrediVerw_LetzteSuchAuswahlAnzeigen"
         Me.chkLetzteSuchAuswahl.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programm
-        Me.chkLetzteSuchAuswahl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.User
+        Me.chkLetzteSuchAuswahl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label1
         '
@@ -142,7 +142,7 @@ Partial Class KrediVerwVorgabeUebersicht
     "n""."
         Me.VorgabeCheckBox1.VorgabeKey = "KrediVerwUebersicht_NeuNachSpeichern"
         Me.VorgabeCheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programm
-        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.User
+        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'GroupBox3
         '
@@ -188,7 +188,7 @@ Partial Class KrediVerwVorgabeUebersicht
         Me.chkStandardZahlungGesperrt.VorgabeInfoText = "Wenn ein neuer Kreditor angelegt wird, wird dieser Wert als Standardwert gesetzt."
         Me.chkStandardZahlungGesperrt.VorgabeKey = "KrediDefault_ZahlungGesperrt"
         Me.chkStandardZahlungGesperrt.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programm
-        Me.chkStandardZahlungGesperrt.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.System
+        Me.chkStandardZahlungGesperrt.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label4
         '
@@ -212,7 +212,7 @@ Partial Class KrediVerwVorgabeUebersicht
     "berwachung gebucht wurden abhängig vom Zahlbetrag angeglichen."
         Me.VorgabeCheckBox2.VorgabeKey = "OÜ_Kredi_Abgleichen"
         Me.VorgabeCheckBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programm
-        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.System
+        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label3
         '
@@ -235,7 +235,7 @@ Partial Class KrediVerwVorgabeUebersicht
         Me.chkSkontovorschOP.VorgabeInfoText = "Der verfügbare Skontoabzug wird während der Skontofrist vom OPBetrag abgezogen."
         Me.chkSkontovorschOP.VorgabeKey = "KrediSkontoVorschInOP"
         Me.chkSkontovorschOP.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programm
-        Me.chkSkontovorschOP.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.System
+        Me.chkSkontovorschOP.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label2
         '
@@ -259,7 +259,7 @@ Partial Class KrediVerwVorgabeUebersicht
     "k schreiben."
         Me.chkDTAUSSkonto.VorgabeKey = "KrediDTAUS_SkontoInVZ2"
         Me.chkDTAUSSkonto.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Programm
-        Me.chkDTAUSSkonto.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.System
+        Me.chkDTAUSSkonto.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label6
         '
@@ -281,7 +281,7 @@ Partial Class KrediVerwVorgabeUebersicht
         Me.VorgabeTextBox1.VorgabeInfoText = "Toleranz beim Suchen nach einem OPBetrag im Suchmakros Fenster."
         Me.VorgabeTextBox1.VorgabeKey = "KrediBetragSucheToleranz"
         Me.VorgabeTextBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.VorgabeTextBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.System
+        Me.VorgabeTextBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label5
         '

@@ -559,7 +559,7 @@ Partial Class KrediVerwZahlung
         Me.EvrovanFormAutoBackColorEnabled = False
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormModul = Quatero.Basis.FormsCore.EvrovanFormModul.Kostenueberwachung
+        Me.EvrovanFormModul = Quatero.Basis.FormsCore.EvrovanFormModul.Kontoueberwachung
         Me.EvrovanGroupBox1.ResumeLayout(False)
         Me.EvrovanGroupBox1.PerformLayout()
         Me.EvrovanGroupBox2.ResumeLayout(False)

@@ -369,7 +369,7 @@ Partial Class KrediVerwZahlungsausgang
         Me.btnZahlDatAnsichtAkt.Location = New System.Drawing.Point(195, 16)
         Me.btnZahlDatAnsichtAkt.Name = "btnZahlDatAnsichtAkt"
         Me.btnZahlDatAnsichtAkt.Size = New System.Drawing.Size(26, 24)
-        Me.btnZahlDatAnsichtAkt.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnZahlDatAnsichtAkt.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnZahlDatAnsichtAkt.EvrovanClickOnEnter = False
         Me.btnZahlDatAnsichtAkt.EvrovanImageKey = "Refresh"
         Me.btnZahlDatAnsichtAkt.TabIndex = 6
@@ -403,7 +403,7 @@ Partial Class KrediVerwZahlungsausgang
         Me.txtBankName.EvrovanDataBoundProzentBox = False
         Me.txtBankName.EvrovanFormatEnabled = False
         Me.txtBankName.EvrovanFormatString = "#,##0.00"
-        Me.txtBankName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanCurrency
+        Me.txtBankName.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBankName.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBankName.EvrovanOnFocusTextSelected = False
         Me.txtBankName.EvrovanProzentAusgabeAktivieren = False
@@ -422,7 +422,7 @@ Partial Class KrediVerwZahlungsausgang
         Me.txtBankKontoInhaber.EvrovanDataBoundProzentBox = False
         Me.txtBankKontoInhaber.EvrovanFormatEnabled = False
         Me.txtBankKontoInhaber.EvrovanFormatString = "#,##0.00"
-        Me.txtBankKontoInhaber.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanCurrency
+        Me.txtBankKontoInhaber.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBankKontoInhaber.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBankKontoInhaber.EvrovanOnFocusTextSelected = False
         Me.txtBankKontoInhaber.EvrovanProzentAusgabeAktivieren = False
@@ -441,7 +441,7 @@ Partial Class KrediVerwZahlungsausgang
         Me.txtBLZ.EvrovanDataBoundProzentBox = False
         Me.txtBLZ.EvrovanFormatEnabled = False
         Me.txtBLZ.EvrovanFormatString = "#,##0.00"
-        Me.txtBLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanCurrency
+        Me.txtBLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBLZ.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBLZ.EvrovanOnFocusTextSelected = False
         Me.txtBLZ.EvrovanProzentAusgabeAktivieren = False
@@ -460,7 +460,7 @@ Partial Class KrediVerwZahlungsausgang
         Me.txtBankkontoNr.EvrovanDataBoundProzentBox = False
         Me.txtBankkontoNr.EvrovanFormatEnabled = False
         Me.txtBankkontoNr.EvrovanFormatString = "#,##0.00"
-        Me.txtBankkontoNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanCurrency
+        Me.txtBankkontoNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBankkontoNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBankkontoNr.EvrovanOnFocusTextSelected = False
         Me.txtBankkontoNr.EvrovanProzentAusgabeAktivieren = False
@@ -524,7 +524,7 @@ Partial Class KrediVerwZahlungsausgang
         Me.txtBankLimit.EvrovanDataBoundProzentBox = False
         Me.txtBankLimit.EvrovanFormatEnabled = False
         Me.txtBankLimit.EvrovanFormatString = "#,##0.00"
-        Me.txtBankLimit.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanCurrency
+        Me.txtBankLimit.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBankLimit.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBankLimit.EvrovanOnFocusTextSelected = False
         Me.txtBankLimit.EvrovanProzentAusgabeAktivieren = False
@@ -542,7 +542,7 @@ Partial Class KrediVerwZahlungsausgang
         Me.txtBankGegenkonto.EvrovanDataBoundProzentBox = False
         Me.txtBankGegenkonto.EvrovanFormatEnabled = False
         Me.txtBankGegenkonto.EvrovanFormatString = "#,##0.00"
-        Me.txtBankGegenkonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanCurrency
+        Me.txtBankGegenkonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBankGegenkonto.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBankGegenkonto.EvrovanOnFocusTextSelected = False
         Me.txtBankGegenkonto.EvrovanProzentAusgabeAktivieren = False
@@ -622,7 +622,7 @@ Partial Class KrediVerwZahlungsausgang
         Me.txtBIC.EvrovanDataBoundProzentBox = False
         Me.txtBIC.EvrovanFormatEnabled = False
         Me.txtBIC.EvrovanFormatString = "#,##0.00"
-        Me.txtBIC.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanCurrency
+        Me.txtBIC.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBIC.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBIC.EvrovanOnFocusTextSelected = False
         Me.txtBIC.EvrovanProzentAusgabeAktivieren = False
@@ -641,7 +641,7 @@ Partial Class KrediVerwZahlungsausgang
         Me.txtIBAN.EvrovanDataBoundProzentBox = False
         Me.txtIBAN.EvrovanFormatEnabled = False
         Me.txtIBAN.EvrovanFormatString = "#,##0.00"
-        Me.txtIBAN.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanCurrency
+        Me.txtIBAN.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtIBAN.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtIBAN.EvrovanOnFocusTextSelected = False
         Me.txtIBAN.EvrovanProzentAusgabeAktivieren = False

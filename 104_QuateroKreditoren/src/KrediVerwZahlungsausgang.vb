@@ -112,17 +112,17 @@ Public Class KrediVerwZahlungsausgang
 
 
         grdAuswahl.EvrovanDGVEditColumns = {"Auswahl", "Zahlbetrag", "Skonto", "Minderung", "DrkWährung"}
-        grdAuswahl.SetColumnFormat("Auswahl", EvrovanDataGridViewColumnFormat.EvrovanCheckBox)
-        grdAuswahl.SetColumnFormat("Zahlbetrag", EvrovanDataGridViewColumnFormat.EvrovanCurrency)
-        grdAuswahl.SetColumnFormat("Minderung", EvrovanDataGridViewColumnFormat.EvrovanCurrency)
-        grdAuswahl.SetColumnFormat("Skonto", EvrovanDataGridViewColumnFormat.EvrovanCurrency)
-        grdAuswahl.SetColumnFormat("OPBetrag", EvrovanDataGridViewColumnFormat.EvrovanCurrency)
-        grdAuswahl.SetColumnFormat("RechBetrag", EvrovanDataGridViewColumnFormat.EvrovanCurrency)
-        grdAuswahl.SetColumnFormat("ZahlungGebucht", EvrovanDataGridViewColumnFormat.EvrovanCurrency)
-        grdAuswahl.SetColumnFormat("MinderungGebucht", EvrovanDataGridViewColumnFormat.EvrovanCurrency)
-        grdAuswahl.SetColumnFormat("SkontoGebucht", EvrovanDataGridViewColumnFormat.EvrovanCurrency)
-        grdAuswahl.SetColumnFormat("GutschriftGebucht", EvrovanDataGridViewColumnFormat.EvrovanCurrency)
-        grdAuswahl.SetColumnFormat("OffeneGutschrift", EvrovanDataGridViewColumnFormat.EvrovanCurrency)
+        grdAuswahl.SetColumnFormat("Auswahl", EvrovanDataGridViewColumnFormat.AuswahlFeld)
+        grdAuswahl.SetColumnFormat("Zahlbetrag", EvrovanDataGridViewColumnFormat.Betrag)
+        grdAuswahl.SetColumnFormat("Minderung", EvrovanDataGridViewColumnFormat.Betrag)
+        grdAuswahl.SetColumnFormat("Skonto", EvrovanDataGridViewColumnFormat.Betrag)
+        grdAuswahl.SetColumnFormat("OPBetrag", EvrovanDataGridViewColumnFormat.Betrag)
+        grdAuswahl.SetColumnFormat("RechBetrag", EvrovanDataGridViewColumnFormat.Betrag)
+        grdAuswahl.SetColumnFormat("ZahlungGebucht", EvrovanDataGridViewColumnFormat.Betrag)
+        grdAuswahl.SetColumnFormat("MinderungGebucht", EvrovanDataGridViewColumnFormat.Betrag)
+        grdAuswahl.SetColumnFormat("SkontoGebucht", EvrovanDataGridViewColumnFormat.Betrag)
+        grdAuswahl.SetColumnFormat("GutschriftGebucht", EvrovanDataGridViewColumnFormat.Betrag)
+        grdAuswahl.SetColumnFormat("OffeneGutschrift", EvrovanDataGridViewColumnFormat.Betrag)
 
         LoadFooter()
 
@@ -269,51 +269,51 @@ Public Class KrediVerwZahlungsausgang
 
         If ExCon.CheckExcel() Then
 
-            Dim FeldFormatter = New ExcelConFeldFormat("RechDatum", "dd.MM.yyyy", UtilDatentyp.EvrovanDate)
+            Dim FeldFormatter = New ExcelConFeldFormat("RechDatum", "dd.MM.yyyy", UtilDatentyp.TypDate)
             FeldFormatColl.Add(FeldFormatter)
-            FeldFormatter = New ExcelConFeldFormat("ValutaDatum", "dd.MM.yyyy", UtilDatentyp.EvrovanDate)
+            FeldFormatter = New ExcelConFeldFormat("ValutaDatum", "dd.MM.yyyy", UtilDatentyp.TypDate)
             FeldFormatColl.Add(FeldFormatter)
-            FeldFormatter = New ExcelConFeldFormat("ZahlDatum", "dd.MM.yyyy", UtilDatentyp.EvrovanDate)
+            FeldFormatter = New ExcelConFeldFormat("ZahlDatum", "dd.MM.yyyy", UtilDatentyp.TypDate)
             FeldFormatColl.Add(FeldFormatter)
-            FeldFormatter = New ExcelConFeldFormat("ZahlungsZiel", "dd.MM.yyyy", UtilDatentyp.EvrovanDate)
+            FeldFormatter = New ExcelConFeldFormat("ZahlungsZiel", "dd.MM.yyyy", UtilDatentyp.TypDate)
             FeldFormatColl.Add(FeldFormatter)
-            FeldFormatter = New ExcelConFeldFormat("SkontoZiel", "dd.MM.yyyy", UtilDatentyp.EvrovanDate)
-            FeldFormatColl.Add(FeldFormatter)
-
-            FeldFormatter = New ExcelConFeldFormat("LiefNr", "", UtilDatentyp.EvrovanString)
-            FeldFormatColl.Add(FeldFormatter)
-            FeldFormatter = New ExcelConFeldFormat("LiefName", "", UtilDatentyp.EvrovanString)
-            FeldFormatColl.Add(FeldFormatter)
-            FeldFormatter = New ExcelConFeldFormat("RechNr", "", UtilDatentyp.EvrovanString)
-            FeldFormatColl.Add(FeldFormatter)
-            FeldFormatter = New ExcelConFeldFormat("BelegNr", "", UtilDatentyp.EvrovanString)
-            FeldFormatColl.Add(FeldFormatter)
-            FeldFormatter = New ExcelConFeldFormat("Kommission", "", UtilDatentyp.EvrovanString)
+            FeldFormatter = New ExcelConFeldFormat("SkontoZiel", "dd.MM.yyyy", UtilDatentyp.TypDate)
             FeldFormatColl.Add(FeldFormatter)
 
-
-            FeldFormatter = New ExcelConFeldFormat("Zahlbetrag", "#,##0.00", UtilDatentyp.EvrovanCurrency)
+            FeldFormatter = New ExcelConFeldFormat("LiefNr", "", UtilDatentyp.TypString)
             FeldFormatColl.Add(FeldFormatter)
-            FeldFormatter = New ExcelConFeldFormat("Minderung", "#,##0.00", UtilDatentyp.EvrovanCurrency)
+            FeldFormatter = New ExcelConFeldFormat("LiefName", "", UtilDatentyp.TypString)
             FeldFormatColl.Add(FeldFormatter)
-            FeldFormatter = New ExcelConFeldFormat("Skonto", "#,##0.00", UtilDatentyp.EvrovanCurrency)
+            FeldFormatter = New ExcelConFeldFormat("RechNr", "", UtilDatentyp.TypString)
             FeldFormatColl.Add(FeldFormatter)
-            FeldFormatter = New ExcelConFeldFormat("OPBetrag", "#,##0.00", UtilDatentyp.EvrovanCurrency)
+            FeldFormatter = New ExcelConFeldFormat("BelegNr", "", UtilDatentyp.TypString)
             FeldFormatColl.Add(FeldFormatter)
-            FeldFormatter = New ExcelConFeldFormat("RechBetrag", "#,##0.00", UtilDatentyp.EvrovanCurrency)
-            FeldFormatColl.Add(FeldFormatter)
-            FeldFormatter = New ExcelConFeldFormat("ZahlungGebucht", "#,##0.00", UtilDatentyp.EvrovanCurrency)
-            FeldFormatColl.Add(FeldFormatter)
-            FeldFormatter = New ExcelConFeldFormat("MinderungGebucht", "#,##0.00", UtilDatentyp.EvrovanCurrency)
-            FeldFormatColl.Add(FeldFormatter)
-            FeldFormatter = New ExcelConFeldFormat("SkontoGebucht", "#,##0.00", UtilDatentyp.EvrovanCurrency)
-            FeldFormatColl.Add(FeldFormatter)
-            FeldFormatter = New ExcelConFeldFormat("GutschriftGebucht", "#,##0.00", UtilDatentyp.EvrovanCurrency)
-            FeldFormatColl.Add(FeldFormatter)
-            FeldFormatter = New ExcelConFeldFormat("OffeneGutschrift", "#,##0.00", UtilDatentyp.EvrovanCurrency)
+            FeldFormatter = New ExcelConFeldFormat("Kommission", "", UtilDatentyp.TypString)
             FeldFormatColl.Add(FeldFormatter)
 
-            FeldFormatter = New ExcelConFeldFormat("OPBetragOhneSkontoV", "#,##0.00", UtilDatentyp.EvrovanCurrency)
+
+            FeldFormatter = New ExcelConFeldFormat("Zahlbetrag", "#,##0.00", UtilDatentyp.TypDouble)
+            FeldFormatColl.Add(FeldFormatter)
+            FeldFormatter = New ExcelConFeldFormat("Minderung", "#,##0.00", UtilDatentyp.TypDouble)
+            FeldFormatColl.Add(FeldFormatter)
+            FeldFormatter = New ExcelConFeldFormat("Skonto", "#,##0.00", UtilDatentyp.TypDouble)
+            FeldFormatColl.Add(FeldFormatter)
+            FeldFormatter = New ExcelConFeldFormat("OPBetrag", "#,##0.00", UtilDatentyp.TypDouble)
+            FeldFormatColl.Add(FeldFormatter)
+            FeldFormatter = New ExcelConFeldFormat("RechBetrag", "#,##0.00", UtilDatentyp.TypDouble)
+            FeldFormatColl.Add(FeldFormatter)
+            FeldFormatter = New ExcelConFeldFormat("ZahlungGebucht", "#,##0.00", UtilDatentyp.TypDouble)
+            FeldFormatColl.Add(FeldFormatter)
+            FeldFormatter = New ExcelConFeldFormat("MinderungGebucht", "#,##0.00", UtilDatentyp.TypDouble)
+            FeldFormatColl.Add(FeldFormatter)
+            FeldFormatter = New ExcelConFeldFormat("SkontoGebucht", "#,##0.00", UtilDatentyp.TypDouble)
+            FeldFormatColl.Add(FeldFormatter)
+            FeldFormatter = New ExcelConFeldFormat("GutschriftGebucht", "#,##0.00", UtilDatentyp.TypDouble)
+            FeldFormatColl.Add(FeldFormatter)
+            FeldFormatter = New ExcelConFeldFormat("OffeneGutschrift", "#,##0.00", UtilDatentyp.TypDouble)
+            FeldFormatColl.Add(FeldFormatter)
+
+            FeldFormatter = New ExcelConFeldFormat("OPBetragOhneSkontoV", "#,##0.00", UtilDatentyp.TypDouble)
             FeldFormatColl.Add(FeldFormatter)
 
             ExCon.FeldFormatColl = FeldFormatColl
@@ -701,7 +701,7 @@ Public Class KrediVerwZahlungsausgang
         count = UtilControls.GetAuswahlCount(grdAuswahl)
 
         If (count <= 0) Then
-            EvrovanMsgBox.Show("Keine Rechnung ausgewählt!", EvrovanMsgBoxStyle.OkOnly + EvrovanMsgBoxStyle.Information, "", "", "KrediVerwStapel", "KeineRechAusgewählt")
+            EvrovanMsgBox.Show("Keine Rechnung ausgewählt!", EvrovanMsgBoxStyle.ButtonOKOnly + EvrovanMsgBoxStyle.PictureInformation, "", "", "KrediVerwStapel", "KeineRechAusgewählt")
 
             Return False
         End If
@@ -726,7 +726,7 @@ Public Class KrediVerwZahlungsausgang
             strList = UtilString.Right(strList, strList.Length - 1)
             ' No is the default button. The function returns True when no blocked row is selected
             ' or the user chooses to continue.
-            If (EvrovanMsgBox.Show("Kreditor(en) " & strList & " ist/sind gesperrt." & vbCrLf & "Aktion wirklich fortsetzen?", EvrovanMsgBoxStyle.YesNo + EvrovanMsgBoxStyle.DefaultButton2 + EvrovanMsgBoxStyle.Exclamation, "Weiter", "Abbrechen", "Hinweis") = Forms.EvrovanMsgBoxResult.Yes) Then
+            If (EvrovanMsgBox.Show("Kreditor(en) " & strList & " ist/sind gesperrt." & vbCrLf & "Aktion wirklich fortsetzen?", EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.DefaultButtonNo + EvrovanMsgBoxStyle.PictureExclamation, "Weiter", "Abbrechen", "Hinweis") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes) Then
                 Return True
             Else
                 Return False
@@ -844,13 +844,13 @@ Public Class KrediVerwZahlungsausgang
 
             ' The transfer list is offered only for output format type 1; type 0 produces DTAUS.
             If Vorgaben.VorgabeInt.GetVorgabewert("BankAusgabeFormatTyp", 0) = 1 Then
-                If (EvrovanMsgBox.Show("Möchten Sie eine Überweisungsliste drucken?", EvrovanMsgBoxStyle.YesNo + EvrovanMsgBoxStyle.Information, "Druckvorschau", "Nicht drucken", "KrediSEPA", "ListeDrucken", "Kreditoren SEPA") = Forms.EvrovanMsgBoxResult.Yes) Then
+                If (EvrovanMsgBox.Show("Möchten Sie eine Überweisungsliste drucken?", EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.PictureInformation, "Druckvorschau", "Nicht drucken", "KrediSEPA", "ListeDrucken", "Kreditoren SEPA") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes) Then
                     Dim Druck As New KrediDruckProvider
                     Druck.Drucken_Überweisungsliste(True)
                 End If
             End If
 
-            If (EvrovanMsgBox.Show("Ausgewählte Rechnungen Zahlungsausgang", EvrovanMsgBoxStyle.YesNo + EvrovanMsgBoxStyle.Information, "Buchen", "Nicht Buchen", "KrediZahlausgang", "DTAUS_ZABuchen") = Forms.EvrovanMsgBoxResult.Yes) Then
+            If (EvrovanMsgBox.Show("Ausgewählte Rechnungen Zahlungsausgang", EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.PictureInformation, "Buchen", "Nicht Buchen", "KrediZahlausgang", "DTAUS_ZABuchen") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes) Then
                 ZahlungsausgangBuchen(KrediConnect.KrediZahlTyp.DTAUSErstellt)
                 ShowData(True)
             End If
@@ -871,7 +871,7 @@ Public Class KrediVerwZahlungsausgang
             ' Same order as the file output, but the booking uses ÜberwGedruckt.
             If (Not ÜberweisungDrucken()) Then Exit Sub
             ActivateForm()
-            If (EvrovanMsgBox.Show("Ausgewählte Rechnungen Zahlungsausgang", EvrovanMsgBoxStyle.YesNo + EvrovanMsgBoxStyle.Information, "Buchen", "Nicht Buchen", "KrediZahlausgang", "DTAUS_ZABuchen") = Forms.EvrovanMsgBoxResult.Yes) Then
+            If (EvrovanMsgBox.Show("Ausgewählte Rechnungen Zahlungsausgang", EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.PictureInformation, "Buchen", "Nicht Buchen", "KrediZahlausgang", "DTAUS_ZABuchen") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes) Then
                 ZahlungsausgangBuchen(KrediConnect.KrediZahlTyp.ÜberwGedruckt)
                 ShowData(True)
             End If

@@ -160,7 +160,7 @@ Public Class Kreditor
             Exit Sub
         End If
         Nachlesen()
-        ProgLog.Anlegen(ProgLog.EvrovanModul.Kreditoren, "Kreditor " & m_RechNr & " gelöscht: " & " LiefNr=" & UtilString.NZ(LiefNr) & ", Rechdatum=" & UtilString.NZ(RechDatum) & ", Rechbetrag=" & UtilString.NZ(GetRechBetrag()), ProgLog.Wichtigkeit.Info)
+        ProgLog.Anlegen(ProgLog.EvrovanModul.Kreditorenverwaltung, "Kreditor " & m_RechNr & " gelöscht: " & " LiefNr=" & UtilString.NZ(LiefNr) & ", Rechdatum=" & UtilString.NZ(RechDatum) & ", Rechbetrag=" & UtilString.NZ(GetRechBetrag()), ProgLog.Wichtigkeit.unkritisch)
         SqlCom.Connection = KrediSqlConnector.GetSqlCon
         ' The parameters are bound once and reused by all four DELETE statements.
         SqlCom.Parameters.AddWithValue("@RechNr", m_RechNr)

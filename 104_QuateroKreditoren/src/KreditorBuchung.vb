@@ -139,10 +139,10 @@ Public Class KreditorBuchung
                 If m_KontoEvrovan = KreditorEvrovanKonto.GSS OrElse m_KontoEvrovan = KreditorEvrovanKonto.GSV Then
                     ' Yes settles the credit note instead of deleting; No leaves everything
                     ' unchanged.
-                    Select Case EvrovanMsgBox.Show("Sie beabsichtigen eine Gutschriftbuchung zu löschen.", EvrovanMsgBoxStyle.YesNo, "Gutschrift ausbuchen", "Buchung löschen")
-                        Case EvrovanMsgBoxResult.No
+                    Select Case EvrovanMsgBox.Show("Sie beabsichtigen eine Gutschriftbuchung zu löschen.", EvrovanMsgBoxStyle.ButtonYesNo, "Gutschrift ausbuchen", "Buchung löschen")
+                        Case EvrovanMsgBoxResult.EvrovanNo
                             Exit Sub
-                        Case EvrovanMsgBoxResult.Yes
+                        Case EvrovanMsgBoxResult.EvrovanYes
                             ' For GSV, m_RechNr is the invoice and the credit note is looked
                             ' up; for GSS it is the other way round. The amount is passed
                             ' without its stored sign.
@@ -158,7 +158,7 @@ Public Class KreditorBuchung
                 End If
             End If
             ' Logged before the DELETE runs, so the entry is written even if the delete fails.
-            ProgLog.Anlegen(ProgLog.EvrovanModul.Kreditoren, "Kreditor Buchung gelöscht: " & m_RechNr & ", " & m_KontoEvrovan.ToString & ", " & m_Betrag, ProgLog.Wichtigkeit.Low)
+            ProgLog.Anlegen(ProgLog.EvrovanModul.Kreditorenverwaltung, "Kreditor Buchung gelöscht: " & m_RechNr & ", " & m_KontoEvrovan.ToString & ", " & m_Betrag, ProgLog.Wichtigkeit.unkritisch)
             Dim cmd As New SqlCommand
             cmd.Connection = SqlConnector.GetSqlCon
 

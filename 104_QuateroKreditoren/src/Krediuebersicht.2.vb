@@ -58,7 +58,7 @@ Partial Public Class Krediuebersicht
                 Setting = Basis.Registry.RegistryInt.GetSetting(Basis.Registry.RegistrySection.KrediVerwaltung, "KrediVerw_UebersichtAnsichtOption", 1)
                 If Setting = 1 Then
                     'offene Rechnungen
-                    m_Filter = New KrediGetOPFilter(KrediRechArt.OffeneRech)
+                    m_Filter = New KrediGetOPFilter(KrediRechArt.offen)
                 ElseIf Setting = 2 Then
                     ' If no filter was ever saved, this gives Nothing, which shows all invoices.
                     m_Filter = Basis.Registry.RegistryObject.GetSetting(Basis.Registry.RegistrySection.KrediVerwaltung, "KrediGetOPFilterNeu", GetType(KrediGetOPFilter), Nothing)

@@ -20,60 +20,6 @@ Partial Public Class Krediuebersicht
     'Eingebuchten Rechnungsbetrag als Variable ablegen
     'da Losefocouserereignis von txtBetrag(mehrmals kommt)
 
-    Private m_SelRechNr As String
-    ''' <summary>
-    ''' Nothing means ShowData binds an empty list.
-    ''' </summary>
-    Private m_Filter As KrediGetOPFilter
-
-    Private m_Status As KrediuebersichtStatus
-    ''' <summary>
-    ''' Holds the invoice amount while creating, because txtBetrag's LostFocus fires more than once.
-    ''' 0 means no amount yet, and the discount fields are then left unchanged.
-    ''' </summary>
-    Private m_CurrentAnlegenRechBetrag As Double
-    Private m_ZahlzielZuMonatsende As Boolean
-    Private m_SkontozielZuMonatsende As Boolean
-
-    Private SqlRe As SqlConnectResult
-    ''' <summary>
-    ''' While True, an empty open-items list still shows a blank new record. ShowDetails resets it
-    ''' to False.
-    ''' </summary>
-    Private Init As Boolean
-
-    Private _Zugriffsrecht_ZahlungGesperrt_Setzen As Boolean
-    Private _Zugriffsrecht_ZahlungGesperrt_Entfernen As Boolean
-    Private _DefaultZahlungGesperrt As Boolean
-
-    Friend WithEvents grdOPs As Quatero.Controls.EvrovanDataGridView
-    Friend WithEvents txtLiefNr As Quatero.Controls.EvrovanTextBox
-    Friend WithEvents txtSkontosatz As Quatero.Controls.EvrovanTextBox
-    Friend WithEvents txtZahlziel As Quatero.Controls.EvrovanTextBox
-    Friend WithEvents txtValutaDatum As Quatero.Controls.ctlDatumEingabe
-    Friend WithEvents txtRechDatum As Quatero.Controls.ctlDatumEingabe
-    Friend WithEvents txtBelegNr As Quatero.Controls.EvrovanTextBox
-    Friend WithEvents txtRechNr As Quatero.Controls.EvrovanTextBox
-    Friend WithEvents txtFiBuKonto As Quatero.Controls.EvrovanTextBox
-    Friend WithEvents chkBankeinzug As System.Windows.Forms.CheckBox
-    Friend WithEvents txtSkontoziel As Quatero.Controls.EvrovanTextBox
-    Friend WithEvents cmbUstSatz As System.Windows.Forms.ComboBox
-    Friend WithEvents cmbKST As Quatero.Controls.EvrovanMCComboBox
-    Friend WithEvents cmbSachbearbeiter As System.Windows.Forms.ComboBox
-    Friend WithEvents cmbKommission As Quatero.Controls.EvrovanMCComboBox
-    Friend WithEvents txtOPBetrag As Quatero.Controls.EvrovanTextBox
-    Friend WithEvents txtRechBetrag As Quatero.Controls.EvrovanTextBox
-    Friend WithEvents cmbDruckWährung As System.Windows.Forms.ComboBox
-    Friend WithEvents bNavGrdOPs As Quatero.Controls.EvrovanBindingNavigator
-    Friend WithEvents bs As System.Windows.Forms.BindingSource
-    Friend WithEvents grdBuchungen As Quatero.Controls.EvrovanDataGridView
-    Friend WithEvents bsRech As System.Windows.Forms.BindingSource
-    Friend WithEvents FormHolderBuchen As Quatero.Controls.SubFormHolder
-    Friend WithEvents FormHolderDetails As Quatero.Controls.SubFormHolder
-    Friend WithEvents grdOPsFooter As Quatero.Controls.DataGridViewFooter
-    Friend WithEvents txtSkontoVorschlag As Quatero.Controls.EvrovanTextBox
-    Friend WithEvents chkZahlungGesperrt As System.Windows.Forms.CheckBox
-
 #End Region
 
 

@@ -31,7 +31,7 @@ Partial Public Class Krediuebersicht
             If m_Status = KrediuebersichtStatus.Anlegen Or _
                m_Status = KrediuebersichtStatus.Bearbeiten Then
                 If UtilInt.NZ(txtLiefNr.Text) <> 0 Then
-                    tmpAdr = New Adresse(CInt(txtLiefNr.Text), AdrGruppe.Lieferanten)
+                    tmpAdr = New Adresse(CInt(txtLiefNr.Text), AdrGruppe.Lieferant)
                     tmpAdr.Nachlesen()
 
                     If MeldungAusgeben Then
@@ -40,10 +40,10 @@ Partial Public Class Krediuebersicht
                     End If
                 Else
                     ' Zero or non-numeric input goes to the search instead of a direct load.
-                    tmpAdr = Adresse.Suchen(AdrGruppe.Lieferanten, txtLiefNr.Text)
+                    tmpAdr = Adresse.Suchen(AdrGruppe.Lieferant, txtLiefNr.Text)
                 End If
             ElseIf m_Status = KrediuebersichtStatus.Ansehen Then
-                tmpAdr = New Adresse(CInt(txtLiefNr.Text), AdrGruppe.Lieferanten)
+                tmpAdr = New Adresse(CInt(txtLiefNr.Text), AdrGruppe.Lieferant)
                 tmpAdr.Nachlesen()
             End If
 
@@ -101,7 +101,7 @@ Partial Public Class Krediuebersicht
                     ElseIf tmpAdr.MwStSatz > 0 Then
                         cmbUstSatz.Text = tmpAdr.MwStSatz
                     Else
-                        cmbUstSatz.Text = Globals.MwstVollSatz
+                        cmbUstSatz.Text = App.Globals.MwstVollSatz
                     End If
 
                     If m_Status = KrediuebersichtStatus.Anlegen Then
@@ -276,7 +276,7 @@ Partial Public Class Krediuebersicht
         ' Nothing here and throws on access.
         grdBuchungen.Columns("ID").Visible = False
         grdBuchungen.Columns("VorgNr").Visible = False
-        grdBuchungen.SetColumnFormat("Betrag", EvrovanDataGridViewColumnFormat.Currency)
+        grdBuchungen.SetColumnFormat("Betrag", EvrovanDataGridViewColumnFormat.Betrag)
         grdBuchungen.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.Datum)
 
         grdBuchungen.Columns("FiBu Konto").HeaderText = "GegenKonto"

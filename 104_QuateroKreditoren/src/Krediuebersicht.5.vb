@@ -154,7 +154,7 @@ Partial Public Class Krediuebersicht
                         AccessApplication.Run("KreditorenBelegNummer").ToString
                     )
             Else ' Noch kein vollständig funktionierendes BelegNummernsystem
-                Dim Nummern As New Nummernkreise(Nummernkreise.Beleg.Kreditoren)
+                Dim Nummern As New Nummernkreise(Nummernkreise.Beleg.KreditorenBeleg)
                 SetPropertyBindingSource(Me.bsRech, "BelegNr",
                                          UtilString.NZ(Nummern.NeueNummer(), ""))
             End If
@@ -206,7 +206,7 @@ Partial Public Class Krediuebersicht
         Else
             sMsg = "Sie beabsichtigen einen Buchungssatz zu löschen!"
         End If
-        If EvrovanMsgBox.Show(sMsg, vbYesNo + vbMsgBoxSetForeground, "Löschen", "Nicht löschen", "KrediÜbersicht", "BuchLöschen") <> EvrovanMsgBoxResult.vbYes Then
+        If EvrovanMsgBox.Show(sMsg, vbYesNo + vbMsgBoxSetForeground, "Löschen", "Nicht löschen", "KrediÜbersicht", "BuchLöschen") <> EvrovanMsgBoxResult.EvrovanYes Then
             Exit Sub
         End If
 
@@ -304,7 +304,7 @@ Partial Public Class Krediuebersicht
     End Function
 
     Private Sub LieferantSuchen()
-        Dim Adr As Adresse = Adresse.Suchen(AdrGruppe.Kreditor)
+        Dim Adr As Adresse = Adresse.Suchen(AdrGruppe.Lieferant)
         If Not Adr Is Nothing Then
             Me.txtLiefNr.Text = CStr(Adr.Nummer)
             SetLieferant()
@@ -321,9 +321,9 @@ Partial Public Class Krediuebersicht
     Public Function CheckDatensatzLeave() As Boolean
         If m_Status = KrediuebersichtStatus.Anlegen Or m_Status = KrediuebersichtStatus.Bearbeiten Then
             Dim ret As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Sie sind gerade beim anlegen/bearbeiten eines Kreditors!", vbYesNoCancel, "Speichern", "Nicht speichern", "KreditorÜbersicht", "Datensatzwechsel")
-            If ret = EvrovanMsgBoxResult.vbYes Then
+            If ret = EvrovanMsgBoxResult.EvrovanYes Then
                 Return Speichern()
-            ElseIf ret = EvrovanMsgBoxResult.vbCancel Then
+            ElseIf ret = EvrovanMsgBoxResult.EvrovanCancel Then
                 Return False
             End If
         End If
@@ -405,7 +405,7 @@ Partial Public Class Krediuebersicht
     Private Function GetCurrentAdresse() As Adresse
         Dim iLiefNr As Integer = UtilInt.NZ(Me.txtLiefNr.Text)
         If iLiefNr <= 0 Then Return Nothing
-        Return New Adresse(iLiefNr, AdrGruppe.Kreditor)
+        Return New Adresse(iLiefNr, AdrGruppe.Lieferant)
     End Function
 
     ''' <summary>
@@ -450,7 +450,7 @@ Partial Public Class Krediuebersicht
     Protected Sub popUp_Löschen_Click(sender As Object, e As EventArgs)
         ' Deletes the selected record by its stored key, not by the values currently in the
         ' text boxes.
-        If EvrovanMsgBox.Show("Kreditor " & m_SelRechNr & " wirklich löschen?", vbYesNo + vbMsgBoxSetForeground, "Löschen", "Nicht löschen", "Bestätigung") = EvrovanMsgBoxResult.vbYes Then
+        If EvrovanMsgBox.Show("Kreditor " & m_SelRechNr & " wirklich löschen?", vbYesNo + vbMsgBoxSetForeground, "Löschen", "Nicht löschen", "Bestätigung") = EvrovanMsgBoxResult.EvrovanYes Then
             Kreditoren.Kreditor.Löschen(m_SelRechNr, CInt(m_SelLiefNr))
             Me.ShowData()
         End If

@@ -166,7 +166,7 @@ Partial Class Krediuebersicht
         Me.btnFunktionen.Location = New System.Drawing.Point(13, 720)
         Me.btnFunktionen.Name = "btnFunktionen"
         Me.btnFunktionen.Size = New System.Drawing.Size(100, 23)
-        Me.btnFunktionen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnFunktionen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnFunktionen.EvrovanClickOnEnter = True
         Me.btnFunktionen.EvrovanImageKey = Nothing
         Me.btnFunktionen.TabIndex = 25
@@ -193,7 +193,7 @@ Partial Class Krediuebersicht
         Me.btnAnlegen.Location = New System.Drawing.Point(5, 720)
         Me.btnAnlegen.Name = "btnAnlegen"
         Me.btnAnlegen.Size = New System.Drawing.Size(26, 24)
-        Me.btnAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAnlegen.EvrovanClickOnEnter = False
         Me.btnAnlegen.EvrovanImageKey = "Plus"
         Me.btnAnlegen.TabIndex = 29
@@ -246,7 +246,7 @@ Partial Class Krediuebersicht
         Me.SplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.SplitContainer1.EvrovanSCPanel2MinSize = 700
         Me.SplitContainer1.EvrovanSCSplitterRegistryKey = "KrediUeber_SplitContainer1"
-        Me.SplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.Width
+        Me.SplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.SplitContainer1.EvrovanSplitterLineEnabled = True
         Me.SplitContainer1.TabIndex = 0
         '
@@ -256,7 +256,7 @@ Partial Class Krediuebersicht
         Me.btnAnlegenKey.Location = New System.Drawing.Point(5, 720)
         Me.btnAnlegenKey.Name = "btnAnlegenKey"
         Me.btnAnlegenKey.Size = New System.Drawing.Size(26, 24)
-        Me.btnAnlegenKey.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnAnlegenKey.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAnlegenKey.EvrovanClickOnEnter = False
         Me.btnAnlegenKey.EvrovanImageKey = Nothing
         Me.btnAnlegenKey.TabIndex = 30
@@ -335,7 +335,7 @@ Partial Class Krediuebersicht
         Me.grdOPs.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn8)
         Me.grdOPs.EvrovanDGVEditColumns = Nothing
         Me.grdOPs.EvrovanDGVRegistryKey = "Krediuebersicht_grdOps"
-        Me.grdOPs.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Width
+        Me.grdOPs.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidth
         Me.grdOPs.EvrovanDGVStyle = True
         Me.grdOPs.TabIndex = 0
         '
@@ -346,7 +346,7 @@ Partial Class Krediuebersicht
         Me.btnMenue.Location = New System.Drawing.Point(219, 9)
         Me.btnMenue.Name = "btnMenue"
         Me.btnMenue.Size = New System.Drawing.Size(26, 24)
-        Me.btnMenue.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnMenue.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnMenue.EvrovanClickOnEnter = False
         Me.btnMenue.EvrovanImageKey = "DropDown"
         Me.btnMenue.TabIndex = 19
@@ -408,7 +408,7 @@ Partial Class Krediuebersicht
         Me.txtSuchBegriff.EvrovanDataBoundProzentBox = False
         Me.txtSuchBegriff.EvrovanFormatEnabled = False
         Me.txtSuchBegriff.EvrovanFormatString = "#,##0.00"
-        Me.txtSuchBegriff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtSuchBegriff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtSuchBegriff.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSuchBegriff.EvrovanOnFocusTextSelected = False
         Me.txtSuchBegriff.EvrovanProzentAusgabeAktivieren = False
@@ -425,7 +425,7 @@ Partial Class Krediuebersicht
         Me.btnKostenBuchen.Location = New System.Drawing.Point(243, 720)
         Me.btnKostenBuchen.Name = "btnKostenBuchen"
         Me.btnKostenBuchen.Size = New System.Drawing.Size(134, 23)
-        Me.btnKostenBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnKostenBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnKostenBuchen.EvrovanClickOnEnter = True
         Me.btnKostenBuchen.EvrovanImageKey = "Buecher"
         Me.btnKostenBuchen.TabIndex = 27
@@ -438,7 +438,7 @@ Partial Class Krediuebersicht
         Me.btnFunktionen2.Location = New System.Drawing.Point(119, 720)
         Me.btnFunktionen2.Name = "btnFunktionen2"
         Me.btnFunktionen2.Size = New System.Drawing.Size(118, 23)
-        Me.btnFunktionen2.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnFunktionen2.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnFunktionen2.EvrovanClickOnEnter = True
         Me.btnFunktionen2.EvrovanImageKey = Nothing
         Me.btnFunktionen2.TabIndex = 26
@@ -470,7 +470,7 @@ Partial Class Krediuebersicht
         Me.SplitContainer2.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.SplitContainer2.EvrovanSCPanel2MinSize = 125
         Me.SplitContainer2.EvrovanSCSplitterRegistryKey = "KrediUeber_SplitContainer2"
-        Me.SplitContainer2.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.Width
+        Me.SplitContainer2.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.SplitContainer2.TabIndex = 14
         '
         'GroupBox4
@@ -553,7 +553,7 @@ Partial Class Krediuebersicht
         Me.grdBuchungen.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn19)
         Me.grdBuchungen.EvrovanDGVEditColumns = Nothing
         Me.grdBuchungen.EvrovanDGVRegistryKey = "Krediuebersicht_grdBuchungen"
-        Me.grdBuchungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Width
+        Me.grdBuchungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidth
         Me.grdBuchungen.EvrovanEnableSystemContextMenu = False
         Me.grdBuchungen.TabIndex = 0
         '
@@ -662,7 +662,7 @@ Partial Class Krediuebersicht
         Me.txtRechBetragNetto.EvrovanDataBoundProzentBox = False
         Me.txtRechBetragNetto.EvrovanFormatEnabled = True
         Me.txtRechBetragNetto.EvrovanFormatString = "#,##0.00"
-        Me.txtRechBetragNetto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtRechBetragNetto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtRechBetragNetto.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRechBetragNetto.EvrovanOnFocusTextSelected = False
         Me.txtRechBetragNetto.EvrovanProzentAusgabeAktivieren = False
@@ -708,7 +708,7 @@ Partial Class Krediuebersicht
         Me.txtOPBetrag.EvrovanDataBoundProzentBox = False
         Me.txtOPBetrag.EvrovanFormatEnabled = True
         Me.txtOPBetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtOPBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtOPBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtOPBetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtOPBetrag.EvrovanOnFocusTextSelected = False
         Me.txtOPBetrag.EvrovanProzentAusgabeAktivieren = False
@@ -737,7 +737,7 @@ Partial Class Krediuebersicht
         Me.txtZahlbetrag.EvrovanDataBoundProzentBox = False
         Me.txtZahlbetrag.EvrovanFormatEnabled = True
         Me.txtZahlbetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtZahlbetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtZahlbetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtZahlbetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtZahlbetrag.EvrovanOnFocusTextSelected = False
         Me.txtZahlbetrag.EvrovanProzentAusgabeAktivieren = False
@@ -766,7 +766,7 @@ Partial Class Krediuebersicht
         Me.txtGutschrift.EvrovanDataBoundProzentBox = False
         Me.txtGutschrift.EvrovanFormatEnabled = True
         Me.txtGutschrift.EvrovanFormatString = "#,##0.00"
-        Me.txtGutschrift.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtGutschrift.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtGutschrift.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGutschrift.EvrovanOnFocusTextSelected = False
         Me.txtGutschrift.EvrovanProzentAusgabeAktivieren = False
@@ -795,7 +795,7 @@ Partial Class Krediuebersicht
         Me.txtMinderung.EvrovanDataBoundProzentBox = False
         Me.txtMinderung.EvrovanFormatEnabled = True
         Me.txtMinderung.EvrovanFormatString = "#,##0.00"
-        Me.txtMinderung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtMinderung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtMinderung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMinderung.EvrovanOnFocusTextSelected = False
         Me.txtMinderung.EvrovanProzentAusgabeAktivieren = False
@@ -824,7 +824,7 @@ Partial Class Krediuebersicht
         Me.txtSkonto.EvrovanDataBoundProzentBox = False
         Me.txtSkonto.EvrovanFormatEnabled = True
         Me.txtSkonto.EvrovanFormatString = "#,##0.00"
-        Me.txtSkonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtSkonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtSkonto.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSkonto.EvrovanOnFocusTextSelected = False
         Me.txtSkonto.EvrovanProzentAusgabeAktivieren = False
@@ -853,7 +853,7 @@ Partial Class Krediuebersicht
         Me.txtRechBetrag.EvrovanDataBoundProzentBox = False
         Me.txtRechBetrag.EvrovanFormatEnabled = True
         Me.txtRechBetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtRechBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtRechBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtRechBetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRechBetrag.EvrovanOnFocusTextSelected = False
         Me.txtRechBetrag.EvrovanProzentAusgabeAktivieren = False
@@ -925,7 +925,7 @@ Partial Class Krediuebersicht
         Me.txtSkontoVorschlag.EvrovanDataBoundProzentBox = False
         Me.txtSkontoVorschlag.EvrovanFormatEnabled = True
         Me.txtSkontoVorschlag.EvrovanFormatString = "#,##0.00"
-        Me.txtSkontoVorschlag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtSkontoVorschlag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtSkontoVorschlag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSkontoVorschlag.EvrovanOnFocusTextSelected = False
         Me.txtSkontoVorschlag.EvrovanProzentAusgabeAktivieren = False
@@ -1064,7 +1064,7 @@ Partial Class Krediuebersicht
         Me.txtSkontoziel.EvrovanDataBoundProzentBox = False
         Me.txtSkontoziel.EvrovanFormatEnabled = False
         Me.txtSkontoziel.EvrovanFormatString = "#,##0.00"
-        Me.txtSkontoziel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtSkontoziel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtSkontoziel.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSkontoziel.EvrovanOnFocusTextSelected = False
         Me.txtSkontoziel.EvrovanProzentAusgabeAktivieren = False
@@ -1154,7 +1154,7 @@ Partial Class Krediuebersicht
         Me.txtSkontosatz.EvrovanDataBoundProzentBox = False
         Me.txtSkontosatz.EvrovanFormatEnabled = False
         Me.txtSkontosatz.EvrovanFormatString = "#,##0.00"
-        Me.txtSkontosatz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtSkontosatz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtSkontosatz.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSkontosatz.EvrovanOnFocusTextSelected = False
         Me.txtSkontosatz.EvrovanProzentAusgabeAktivieren = False
@@ -1172,7 +1172,7 @@ Partial Class Krediuebersicht
         Me.txtZahlziel.EvrovanDataBoundProzentBox = False
         Me.txtZahlziel.EvrovanFormatEnabled = False
         Me.txtZahlziel.EvrovanFormatString = "#,##0.00"
-        Me.txtZahlziel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtZahlziel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtZahlziel.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtZahlziel.EvrovanOnFocusTextSelected = False
         Me.txtZahlziel.EvrovanProzentAusgabeAktivieren = False
@@ -1209,7 +1209,7 @@ Partial Class Krediuebersicht
         Me.txtBelegNr.EvrovanDataBoundProzentBox = False
         Me.txtBelegNr.EvrovanFormatEnabled = False
         Me.txtBelegNr.EvrovanFormatString = "#,##0.00"
-        Me.txtBelegNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtBelegNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBelegNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBelegNr.EvrovanOnFocusTextSelected = False
         Me.txtBelegNr.EvrovanProzentAusgabeAktivieren = False
@@ -1227,7 +1227,7 @@ Partial Class Krediuebersicht
         Me.txtRechNr.EvrovanDataBoundProzentBox = False
         Me.txtRechNr.EvrovanFormatEnabled = False
         Me.txtRechNr.EvrovanFormatString = "#,##0.00"
-        Me.txtRechNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtRechNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtRechNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRechNr.EvrovanOnFocusTextSelected = False
         Me.txtRechNr.EvrovanProzentAusgabeAktivieren = False
@@ -1301,7 +1301,7 @@ Partial Class Krediuebersicht
         Me.txtBIC.EvrovanDataBoundProzentBox = False
         Me.txtBIC.EvrovanFormatEnabled = False
         Me.txtBIC.EvrovanFormatString = "#,##0.00"
-        Me.txtBIC.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtBIC.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBIC.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBIC.EvrovanOnFocusTextSelected = False
         Me.txtBIC.EvrovanProzentAusgabeAktivieren = False
@@ -1322,7 +1322,7 @@ Partial Class Krediuebersicht
         Me.txtIBAN.EvrovanDataBoundProzentBox = False
         Me.txtIBAN.EvrovanFormatEnabled = False
         Me.txtIBAN.EvrovanFormatString = "#,##0.00"
-        Me.txtIBAN.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtIBAN.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtIBAN.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtIBAN.EvrovanOnFocusTextSelected = False
         Me.txtIBAN.EvrovanProzentAusgabeAktivieren = False
@@ -1343,7 +1343,7 @@ Partial Class Krediuebersicht
         Me.txtFiBuKonto.EvrovanDataBoundProzentBox = False
         Me.txtFiBuKonto.EvrovanFormatEnabled = False
         Me.txtFiBuKonto.EvrovanFormatString = "#,##0.00"
-        Me.txtFiBuKonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtFiBuKonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtFiBuKonto.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFiBuKonto.EvrovanOnFocusTextSelected = False
         Me.txtFiBuKonto.EvrovanProzentAusgabeAktivieren = False
@@ -1463,7 +1463,7 @@ Partial Class Krediuebersicht
         Me.txtBankKontoNr.EvrovanDataBoundProzentBox = False
         Me.txtBankKontoNr.EvrovanFormatEnabled = False
         Me.txtBankKontoNr.EvrovanFormatString = "#,##0.00"
-        Me.txtBankKontoNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtBankKontoNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBankKontoNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBankKontoNr.EvrovanOnFocusTextSelected = False
         Me.txtBankKontoNr.EvrovanProzentAusgabeAktivieren = False
@@ -1483,7 +1483,7 @@ Partial Class Krediuebersicht
         Me.txtBLZ.EvrovanDataBoundProzentBox = False
         Me.txtBLZ.EvrovanFormatEnabled = False
         Me.txtBLZ.EvrovanFormatString = "#,##0.00"
-        Me.txtBLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtBLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBLZ.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBLZ.EvrovanOnFocusTextSelected = False
         Me.txtBLZ.EvrovanProzentAusgabeAktivieren = False
@@ -1503,7 +1503,7 @@ Partial Class Krediuebersicht
         Me.txtBank.EvrovanDataBoundProzentBox = False
         Me.txtBank.EvrovanFormatEnabled = False
         Me.txtBank.EvrovanFormatString = "#,##0.00"
-        Me.txtBank.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtBank.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBank.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBank.EvrovanOnFocusTextSelected = False
         Me.txtBank.EvrovanProzentAusgabeAktivieren = False
@@ -1522,7 +1522,7 @@ Partial Class Krediuebersicht
         Me.txtOrt.EvrovanDataBoundProzentBox = False
         Me.txtOrt.EvrovanFormatEnabled = False
         Me.txtOrt.EvrovanFormatString = "#,##0.00"
-        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtOrt.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtOrt.EvrovanOnFocusTextSelected = False
         Me.txtOrt.EvrovanProzentAusgabeAktivieren = False
@@ -1541,7 +1541,7 @@ Partial Class Krediuebersicht
         Me.txtStraße.EvrovanDataBoundProzentBox = False
         Me.txtStraße.EvrovanFormatEnabled = False
         Me.txtStraße.EvrovanFormatString = "#,##0.00"
-        Me.txtStraße.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtStraße.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtStraße.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtStraße.EvrovanOnFocusTextSelected = False
         Me.txtStraße.EvrovanProzentAusgabeAktivieren = False
@@ -1560,7 +1560,7 @@ Partial Class Krediuebersicht
         Me.txtName2.EvrovanDataBoundProzentBox = False
         Me.txtName2.EvrovanFormatEnabled = False
         Me.txtName2.EvrovanFormatString = "#,##0.00"
-        Me.txtName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtName2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtName2.EvrovanOnFocusTextSelected = False
         Me.txtName2.EvrovanProzentAusgabeAktivieren = False
@@ -1579,7 +1579,7 @@ Partial Class Krediuebersicht
         Me.txtName1.EvrovanDataBoundProzentBox = False
         Me.txtName1.EvrovanFormatEnabled = False
         Me.txtName1.EvrovanFormatString = "#,##0.00"
-        Me.txtName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtName1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtName1.EvrovanOnFocusTextSelected = False
         Me.txtName1.EvrovanProzentAusgabeAktivieren = False
@@ -1597,7 +1597,7 @@ Partial Class Krediuebersicht
         Me.txtLiefNr.EvrovanDataBoundProzentBox = False
         Me.txtLiefNr.EvrovanFormatEnabled = False
         Me.txtLiefNr.EvrovanFormatString = "#,##0.00"
-        Me.txtLiefNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sfvtNormal
+        Me.txtLiefNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtLiefNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtLiefNr.EvrovanOnFocusTextSelected = False
         Me.txtLiefNr.EvrovanProzentAusgabeAktivieren = False
