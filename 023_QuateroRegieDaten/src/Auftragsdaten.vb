@@ -23,6 +23,8 @@ Public Class Auftragsdaten
         WartungsAuftrag = 6
         Wartungsrechnung = 7
         Auftrag = 8
+        Baustelle = 9
+        Adresse = 10
     End Enum
 
     Private m_LfdNr_Termin As String

@@ -273,7 +273,7 @@ Partial Public Class EvrovanWarenKorb
                                                             strProjektNummer,
                                                             VorgangsNummer,
                                                             Date.Today,
-                                                            Docbox.Allgemein.DocboxArchivProvider.ArchivProviderDokumentTyp.DigitaleDatei,
+                                                            Docbox.Allgemein.StrukturBase.DebitorDokumentenTyp.Sonstiges,
                                                             strAktNummer,
                                                             False) Then
                         '--- archivieren erfolgreich

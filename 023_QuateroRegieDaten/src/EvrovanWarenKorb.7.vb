@@ -123,7 +123,7 @@ Partial Public Class EvrovanWarenKorb
                 End If
 
                 clsPositionsDaten.Positionen.Stueck = NZ(ZeitinMinuten, 0)
-                ArtikelObjekt.DatenSourceFürOpenFestlegen = Quatero.Artikel.Daten.Sätze.DatenSourceBeimLesen.Notebookverbindung
+                ArtikelObjekt.DatenSourceFürOpenFestlegen = Quatero.Artikel.Daten.Sätze.DatenSourceBeimLesen.Artikel
 
                 ArtikelObjekt.HKZ = NZ(HKZ)
                 ArtikelObjekt.BestellNr = NZ(Bestellnr)

@@ -979,6 +979,26 @@ Partial Public Class RegieAuftrag
 
     End Sub
 
+    ''' <summary>Fills Adr from the address master entry KundenNummer/KundenGruppe; no number leaves it empty.</summary>
+    Private Sub RechnungsAdresseAusAdressStammLesen(ByVal Adr As Anschrift.Rechnung)
+        If UtilInt.NumLeer(KundenNummer) Then Return
+        Dim Stamm As New Adresse(KundenNummer, KundenGruppe)
+        Stamm.Nachlesen()
+        Adr.KundenNummer = Stamm.Nummer
+        Adr.Gruppe = CShort(Stamm.Gruppe)
+        Adr.Anrede = Stamm.Anrede
+        Adr.Suchname = Stamm.SuchName
+        Adr.Name1 = Stamm.Name1
+        Adr.Name2 = Stamm.Name2
+        Adr.Name3 = Stamm.Name3
+        Adr.Straße = Stamm.Strasse
+        Adr.Land = Stamm.Land
+        Adr.PLZ = Stamm.PLZ
+        Adr.Ort = Stamm.Ort
+        Adr.Telefon = Stamm.Telefon
+        Adr.Handy = Stamm.Handy
+    End Sub
+
     Private Sub RechnungsAdresseBelegen(ByVal Adr As Anschrift.Rechnung)
         AdresseRechnung = Adr
     End Sub

@@ -71,6 +71,7 @@ Public Enum AdrGruppe
     Kunde = 1
     Lieferant = 3
     Personal = 4
+    Baustelle = 5
 End Enum
 
 Public Enum AdrKontaktTyp

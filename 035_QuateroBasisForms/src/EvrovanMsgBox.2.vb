@@ -30,6 +30,8 @@ Public Enum EvrovanMsgBoxStyle
             SpeicherOptionJaSpeichern + PictureExclamation + DefaultButtonYes
     DialogLoeschenDefaultButtonNo = AnsichtProgendeVisible + ButtonYesNoCustum _
             + SpeicherOptionJaSpeichern + PictureExclamation + DefaultButtonNo
+    ''' <summary>Added to a style: the message is also written to the trace log.</summary>
+    Protokoll = 100000
 End Enum
 
 ''' <summary>

@@ -54,6 +54,7 @@ Public Class EvrovanMsgBox
         m_ButtonYesText = ButtonYesText
         m_ButtonNoText = ButtonNoText
         m_MsgText = MsgText
+        If BoxStyle >= EvrovanMsgBoxStyle.Protokoll Then Trace.WriteLine(MsgText)
         Me.LabelText.Text = MsgText
         DirectCast(Me, Form).Text = Titel
 
@@ -448,6 +449,7 @@ Public Class EvrovanMsgBox
         ' gives warning, default Yes, all options and Yes/No buttons. A zero digit or a digit
         ' without a match keeps that field's default, and the digit is still subtracted.
         rest = CType(BoxStyle, Integer)
+        If rest >= EvrovanMsgBoxStyle.Protokoll Then rest -= EvrovanMsgBoxStyle.Protokoll
 
         ' Bis zum 4 stelligen Wert 10000
         num = rest / 10000

@@ -10,6 +10,13 @@ Public Class NotebookAbgleich
         Notebook = 2
         IPad = 3
         Cloud = 4
+        Werkstatt = 5
+        Montage = 6
+        Wagen = 7
+        Offen = 8
+        Verarbeitet = 9
+        RegieAuftrag = 10
+        WebWertBrief = 11
     End Enum
 
     Public Enum AttachmentTyp
@@ -19,6 +26,7 @@ Public Class NotebookAbgleich
         PDF = 3
         Bild = 4
         UGL = 5
+        ABA_PDF_Client = 6
     End Enum
 
     Public Enum StatusTyp
@@ -36,6 +44,7 @@ Public Class NotebookAbgleich
         LeistungErbracht = 8
         Erledigt = 9
         Archiviert = 10
+        AngelegtVorOrt = 11
     End Enum
 
     ''' <summary>
@@ -75,6 +84,8 @@ Public Class NotebookAbgleich
         anstehendeUploads = 3
         Loading = 4
         geladen = 10
+        ABA_versendet = 11
+        ABA_gedruckt = 12
     End Enum
 
 

@@ -4,7 +4,7 @@ Imports System.Data.SqlClient
 Imports Quatero.Basis.Datentypen
 
 
-Public Class SqlConnector
+Partial Public Class SqlConnector
 
     Public Function CreateSqlCommand() As SqlCommand
         Dim CMD As New SqlCommand

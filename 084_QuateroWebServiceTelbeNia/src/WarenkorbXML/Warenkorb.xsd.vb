@@ -734,6 +734,8 @@ Namespace WarenkorbXML
         Lohn
 
         manuell
+
+        Angebotsposition
     End Enum
 
     ''' <summary>
