@@ -1,6 +1,6 @@
 Option Compare Text
 
-' Base classes the subclasses in this part inherit from (Datenzugriff namespace): delete a partial
+' Base classes that 029's subclasses inherit from: delete a partial
 ' invoice / credit note of an order with its positions, like evrovanProjektauftragLieferscheine.
 Namespace Global.Quatero.Projektauftrag.Datenzugriff
 
