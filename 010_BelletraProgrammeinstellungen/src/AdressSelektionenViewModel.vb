@@ -65,7 +65,7 @@ Public Class AdressSelektionenViewModel
             AddHandler gruppenUiModel.ItemAdded, Sub(newItem)
                                                      Try
                                                          Dim NewRow = CType(_SelektionenTable.NewRow, tblAdressenUserdefBezeichnung.AdressenUserdefBezeichnungRow)
-                                                         NewRow.Gruppe = newItem.Gruppe
+                                                         NewRow.Gruppe = CByte(newItem.Gruppe)
                                                          ' CByte throws for a Nummer above 255. The empty
                                                          ' Catch drops that, so the item stays visible but
                                                          ' gets no table row and is never saved.
@@ -81,7 +81,7 @@ Public Class AdressSelektionenViewModel
                                                            ' PrimaryKey properties, Gruppe and Nummer. If no
                                                            ' row matches, BeginEdit fails and the change is
                                                            ' silently lost.
-                                                           Dim existingRow As tblAdressenUserdefBezeichnung.AdressenUserdefBezeichnungRow = _SelektionenTable.FindByGruppeNummer(CShort(keys("Gruppe").PropertyValue), CByte(keys("Nummer").PropertyValue))
+                                                           Dim existingRow As tblAdressenUserdefBezeichnung.AdressenUserdefBezeichnungRow = _SelektionenTable.FindByGruppeNummer(CByte(keys("Gruppe").PropertyValue), CInt(keys("Nummer").PropertyValue))
 
                                                            existingRow.BeginEdit()
                                                            ' dataField is used as a column name, so it must

@@ -229,7 +229,7 @@ Public Class ArtikelBestellbuchViewModel
   End Function
 
   Public Shared Function GetAnzeigebedingung(ID As Byte, DefaultwertNeu As String) As String
-    Return VorgabeStr.GetVorgabewert("BestPosMarker" & ID & "BedWPF", DefaultwertNeu, True)
+    Return VorgabeStr.GetVorgabewert("BestPosMarker" & ID & "BedWPF", DefaultwertNeu)
   End Function
 
 #Region "Einstellungen Bestellübersicht"

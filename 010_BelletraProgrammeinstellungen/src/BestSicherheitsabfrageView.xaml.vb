@@ -166,7 +166,7 @@ Public Class BestSicherheitsabfrageViewModel
             MsgBox("Sich müssen ein Datensatz auswählen!", MsgBoxStyle.Information, "Belletra Programmeinstellungen - Hinweis")
             Exit Sub
         End If
-        If EvrovanMsgBox.Show("Soll der Datensatz wirklich gelöscht werden?", EvrovanMsgBoxStyle.YesNoRemember, "Löschen", "Nicht löschen", "ProgEinstellungen", "TextLöschen", "Text löschen Frage") = EvrovanMsgBoxResult.EvrovanYes Then
+        If EvrovanMsgBox.Show("Soll der Datensatz wirklich gelöscht werden?", EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.SpeicherOptionJaNeinSpeichern, "Löschen", "Nicht löschen", "ProgEinstellungen", "TextLöschen", "Text löschen Frage") = EvrovanMsgBoxResult.EvrovanYes Then
             BestSicherheitsList.Remove(ListSelectedItem)
             If currentDataGrid IsNot Nothing Then
                 currentDataGrid.CommitAndRefresh()
@@ -251,7 +251,7 @@ Public Class BestSicherheitsabfrageViewModel
                                 ' AdressID 0 names 'Aktivierte Lieferanten'. Otherwise
                                 ' BezVorgabeBestExport is the empty field, and 'Lieferantennummer'
                                 ' is named.
-                                EvrovanMsgBox.Show("Das Feld " & IIf(ListSelectedItem.AdressID = 0, "'Aktivierte Lieferanten'", "'Lieferantennummer'") & " muss ausgefüllt sein.", , "Achtung")
+                                EvrovanMsgBox.Show("Das Feld " & IIf(ListSelectedItem.AdressID = 0, "'Aktivierte Lieferanten'", "'Lieferantennummer'") & " muss ausgefüllt sein.", EvrovanMsgBoxStyle.ButtonOKOnly, "Achtung")
                                 TexteCancelSelectedChanged = True
                             End If
                         End If

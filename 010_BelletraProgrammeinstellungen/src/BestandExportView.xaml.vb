@@ -9,10 +9,10 @@ Public Class BestandExportView
     Public Sub btnPfadKonfigDatei_Click(sender As Object, e As RoutedEventArgs) Handles btnPfadKonfigDatei.Click
         ' The current text is passed as both start path and default, and the dialog lists only
         ' .CFG files.
-        txtPfadKonfigDatei.Text = UtilDienst.SelectFile(txtPfadKonfigDatei.Text, txtPfadKonfigDatei.Text, "*.CFG|*.CFG")
+        txtPfadKonfigDatei.Text = Quatero.Basis.Forms.UtilForm.SelectFile(Filter:="*.CFG|*.CFG", FileName:=txtPfadKonfigDatei.Text, InitDir:=txtPfadKonfigDatei.Text)
     End Sub
     Public Sub btnPfadProgramm_Click(sender As Object, e As RoutedEventArgs) Handles btnPfadProgramm.Click
-        txtPfadProgramm.Text = UtilDienst.SelectFile(txtPfadProgramm.Text, txtPfadProgramm.Text, "*.*|*.*")
+        txtPfadProgramm.Text = Quatero.Basis.Forms.UtilForm.SelectFile(Filter:="*.*|*.*", FileName:=txtPfadProgramm.Text, InitDir:=txtPfadProgramm.Text)
     End Sub
 
 End Class

@@ -27,7 +27,7 @@ Public Class BuchbutlerViewModel
     Public Property BeimLaden As Boolean = True
 
     Public Sub New()
-        LoadVariables()
+        Belletra.Basis.Variables.GlobalVar.LoadVariables()
         ' This reads the stored flag into the property while BeimLaden is still True. A missing
         ' row or a NULL value reads as off.
         Me.BuchButler_Aktiv = UtilBool.NZ(Datenbank.SQLConnect.DLookUp("FormatAktiv", "VorgabewerteBestellExport", "Zielformat='Buchbutler'"), False)

@@ -102,7 +102,7 @@ Public Class DesignViewModel
     ''' </summary>
     Function ConvertColorValue(ByVal value As System.Windows.Media.Color) As Object
         Dim tmpColorValue As System.Drawing.Color
-        tmpColorValue = Drawing.Color.FromArgb(value.A, value.R, value.G, value.B)
+        tmpColorValue = System.Drawing.Color.FromArgb(value.A, value.R, value.G, value.B)
         Return System.Drawing.ColorTranslator.ToWin32(tmpColorValue)
     End Function
 

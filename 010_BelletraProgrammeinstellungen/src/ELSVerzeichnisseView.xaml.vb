@@ -34,8 +34,8 @@ Public Class ELSVerzeichnisseView
     Private Sub DataGridCell_PreviewMouseLeftButtonDown(sender As Object, e As MouseButtonEventArgs)
         Dim cell As DataGridCell = TryCast(sender, DataGridCell)
         If Not cell Is Nothing Then
-            Dim row As DataGridRow = cell.FindAncestor(Of DataGridRow)()
-            Dim objDataGrid As System.Windows.Controls.DataGrid = cell.FindAncestor(Of System.Windows.Controls.DataGrid)()
+            Dim row As DataGridRow = VisualTools.FindAncestor(Of DataGridRow)(cell)
+            Dim objDataGrid As System.Windows.Controls.DataGrid = VisualTools.FindAncestor(Of System.Windows.Controls.DataGrid)(cell)
 
             If Not cell.IsEditing AndAlso Not cell.IsReadOnly Then
                 If Not cell.IsEditing Then

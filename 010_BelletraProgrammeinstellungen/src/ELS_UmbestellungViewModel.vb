@@ -134,7 +134,7 @@ Public Class ELS_UmbestellungViewModel
                                                            Exit Sub
                                                        End If
                                                        Dim eErgebnis As EvrovanMsgBoxResult
-                                                       eErgebnis = EvrovanMsgBox.Show("Soll der Datensatz wirklich gelöscht werden?", EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.DefaultButtonNo + EvrovanMsgBoxStyle.PictureExclamation + EvrovanMsgBoxStyle.Modally_Modal, "Löschen", "Nicht löschen", "ProgEinstellungen",
+                                                       eErgebnis = EvrovanMsgBox.Show("Soll der Datensatz wirklich gelöscht werden?", EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.DefaultButtonNo + EvrovanMsgBoxStyle.PictureExclamation, "Löschen", "Nicht löschen", "ProgEinstellungen",
                                                                            "ELS_Umbestellung", "Datensatz löschen Frage")
 
                                                        ' Only the answer Ja removes the item; any other
@@ -163,7 +163,7 @@ Public Class ELS_UmbestellungViewModel
 
             If Not Me._LieferantAuswahlList Is value Then
                 Me._LieferantAuswahlList = value
-                Me.NotifyPropertyChanged(Function() Me.LieferantAuswahlList)
+                Me.Notify(Function() Me.LieferantAuswahlList)
             End If
         End Set
     End Property
@@ -178,7 +178,7 @@ Public Class ELS_UmbestellungViewModel
 
             If Not Me._ELSUmbestellungList Is value Then
                 Me._ELSUmbestellungList = value
-                Me.NotifyPropertyChanged(Function() Me.ELSUmbestellungList)
+                Me.Notify(Function() Me.ELSUmbestellungList)
             End If
         End Set
     End Property

@@ -17,7 +17,7 @@ Public Class EmailSetupView
     Public Sub btnThunderboldPfadAuswählen_Click(sender As Object, e As RoutedEventArgs) Handles btnThunderboldPfadAuswählen.Click
         ' The current text is passed in with a start folder under the data path plus "CFG\" and a
         ' filter that offers only thunderbird.exe. Whatever SelectFile returns replaces the text.
-        txtThunderbirdPfad.Text = Basis.UtilDienst.SelectFile(txtThunderbirdPfad.Text, Quatero.Basis.App.ProgPfad.DatenPfad & "CFG\", "Thunderbird|thunderbird.exe")
+        txtThunderbirdPfad.Text = Quatero.Basis.Forms.UtilForm.SelectFile(Filter:="Thunderbird|thunderbird.exe", FileName:=txtThunderbirdPfad.Text, InitDir:=Quatero.Basis.App.ProgPfad.DatenPfad & "CFG\")
     End Sub
 
     Public Sub New()

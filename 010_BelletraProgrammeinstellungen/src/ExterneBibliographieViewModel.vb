@@ -1291,7 +1291,7 @@ Public Class ExterneBibliographieViewModel
                                                            MsgBox("Sie müssen eine Datensatz auswählen!", MsgBoxStyle.Information, "Belletra Programmeinstellungen - Hinweis")
                                                            Exit Sub
                                                        Else
-                                                           Dim result = EvrovanMsgBox.Show("Soll der Datensatz wirklich gelöscht werden?", EvrovanMsgBoxStyle.YesNoCancel, "Löschen", "Nicht löschen", "ProgEinstellungen", "BiblioListLöschen", "Externe Bibliographie Liste löschen Frage")
+                                                           Dim result = EvrovanMsgBox.Show("Soll der Datensatz wirklich gelöscht werden?", EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Nicht löschen", "ProgEinstellungen", "BiblioListLöschen", "Externe Bibliographie Liste löschen Frage")
                                                            If result = EvrovanMsgBoxResult.EvrovanYes Then
                                                                ' Removing the item raises ItemDeleted, which marks
                                                                ' the matching data row for deletion. Only the Yes

@@ -231,7 +231,7 @@ Public Class FTP_AnabelViewModel
 
 
         If Not chkBestellbuchV2 = True Then
-            If EvrovanWpfMsgBox.ShowSimple($"Der neue FTP Server funktioniert nur mit dem neuen Bestellbuch.{vbNewLine}Neues Bestellbuch jetzt aktivieren?", "Bestellbuch V2 aktivieren", "Umstellung abbrechen", "Jetzt aktivieren") = EvrovanWpfMsgBox.MsgBoxResult.msgboxresultRechterButton Then
+            If EvrovanWpfMsgBox.ShowSimple($"Der neue FTP Server funktioniert nur mit dem neuen Bestellbuch.{vbNewLine}Neues Bestellbuch jetzt aktivieren?", "Bestellbuch V2 aktivieren", "Umstellung abbrechen", "Jetzt aktivieren") = MsgBoxModel.EvrovanMsgBoxResult.EvrovanNo Then
                 chkBestellbuchV2_auf_1 = True
             Else
                 Exit Sub
@@ -239,7 +239,7 @@ Public Class FTP_AnabelViewModel
         End If
 
         If Not chkELSImportV2 = True Then
-            If EvrovanWpfMsgBox.ShowSimple($"Das neue Bestellbuch funktioniert nur mit der neuen ELS Verarbeitung.{vbNewLine}Neue ELS Verarbeitung aktivieren?", "ELS V2 aktivieren", "Umstellung abbrechen", "Jetzt aktivieren") = EvrovanWpfMsgBox.MsgBoxResult.msgboxresultRechterButton Then
+            If EvrovanWpfMsgBox.ShowSimple($"Das neue Bestellbuch funktioniert nur mit der neuen ELS Verarbeitung.{vbNewLine}Neue ELS Verarbeitung aktivieren?", "ELS V2 aktivieren", "Umstellung abbrechen", "Jetzt aktivieren") = MsgBoxModel.EvrovanMsgBoxResult.EvrovanNo Then
                 chkELSImportV2_auf_1 = True
             Else
                 Exit Sub
@@ -279,7 +279,7 @@ Public Class FTP_AnabelViewModel
         End If
 
         If Not PhoneAPI_Aktiv = True Then
-            If EvrovanWpfMsgBox.ShowSimple($"Der neue FTP Server kann nur noch ELS Abruf aber keine Bestellung.{vbNewLine}Neue Bestell-Schnittstelle aktivieren?", "Phone API aktivieren", "Umstellung abbrechen", "Jetzt aktivieren") = EvrovanWpfMsgBox.MsgBoxResult.msgboxresultRechterButton Then
+            If EvrovanWpfMsgBox.ShowSimple($"Der neue FTP Server kann nur noch ELS Abruf aber keine Bestellung.{vbNewLine}Neue Bestell-Schnittstelle aktivieren?", "Phone API aktivieren", "Umstellung abbrechen", "Jetzt aktivieren") = MsgBoxModel.EvrovanMsgBoxResult.EvrovanNo Then
                 ' Tested without a message box, so only the abort message below is shown on
                 ' failure. With False the real test result is returned.
                 If Not TestBratavanPhone(False) Then
@@ -324,7 +324,7 @@ Public Class FTP_AnabelViewModel
 
         ' The support ticket is sent only outside the debugger and not on a developer machine.
         If Not Debugger.IsAttached AndAlso GlobalVar.isEntwicklerPC = False Then
-            Dim tmpTicket As New clsSupportTicket
+            Dim tmpTicket As New GALRIVIK.clsSupportTicket
             tmpTicket.BugZilla_Send(1, GlobalVar.LiBraSRegistierung.Nummer, 4, "AUTOTICKET - Könemann wurde auf SFTP und PhoneAPI umgestellt.")
         End If
 
@@ -339,7 +339,7 @@ Public Class FTP_AnabelViewModel
     ''' keep their values.
     ''' </summary>
     Private Sub StandardwerteWiederherstellen(ByVal parameter As String)
-        If EvrovanMsgBox.Show("Sind Sie sicher, dass die Standardwerte gesetzt werden sollen? Die bisherige Konfiguration wird dadurch eventuell überschrieben und ist nicht wiederherstellbar.", EvrovanMsgBoxStyle.msgboxstyleOKCancel, "Standardwerte wiederherstellen", "Abbrechen", "ProgEinstellungen", "VLBTIXView", "Standardwerte setzen") = EvrovanMsgBoxResult.EvrovanYes Then
+        If EvrovanMsgBox.Show("Sind Sie sicher, dass die Standardwerte gesetzt werden sollen? Die bisherige Konfiguration wird dadurch eventuell überschrieben und ist nicht wiederherstellbar.", EvrovanMsgBoxStyle.ButtonYesNo, "Standardwerte wiederherstellen", "Abbrechen", "ProgEinstellungen", "VLBTIXView", "Standardwerte setzen") = EvrovanMsgBoxResult.EvrovanYes Then
             Select Case parameter
                 Case "Anabel"
                     Hostname = "transfer03.anabel.de"

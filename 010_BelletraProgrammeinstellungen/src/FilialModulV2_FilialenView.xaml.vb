@@ -24,7 +24,7 @@ Public Class FilialModulV2_FilialenView
     Private Sub FilialModul2AktivChckBox_Checked(sender As Object, e As RoutedEventArgs)
         If Not Loading Then
             Dim len = EvrovanWpfMsgBox.Show("FilialModulV2_FilialenView", "FilialModulV2_aktiv_Sicherheitsabfrage", String.Format("FilialModulV2 ermöglichen{0}ACHTUNG: Diese Modul darf nicht parallel mit dem alten Filialmodul aktiv sein.{1}Bei Änderung der Einstellungen können auch Werte aus dem alten Filialmodul betroffen sein.", vbCrLf, vbCrLf), "FilialmodulV2 aktiv schalten", "Wirklich aktiv schalten", "Nicht aktiv schalten")
-            If len = BelletraWpfMsgBoxResult.Yes Then
+            If len = MsgBoxModel.EvrovanMsgBoxResult.EvrovanYes Then
                 ' Upper-casing the entry makes the password check ignore case.
                 Dim checkpassword = EvrovanEingabeBox.ShowPasswordEingabe("Bitte das Aktivierungs-Kennwort eintragen", "Bestellbuch Aktivierungs-Kennwort", "").ToUpper()
                 If checkpassword <> "AKTIVIERUNGSKENNWORT_PLATZHALTER" Then

@@ -32,7 +32,7 @@ Public Class FilialModulV2_FilialenViewModel
         Try
             _NexusServiceURL = VorgabeStr.GetVorgabewert("FILIALMOD2_NexusHost", "https://nexus.example")
             _NexusUsername = VorgabeStr.GetVorgabewert("FILIALMOD2_NexusUserName", "")
-            _NexusPasswort = VorgabeStr.GetVorgabewert("FILIALMOD2_NexusUserPassword", "", True)
+            _NexusPasswort = VorgabeStr.GetVorgabewert("FILIALMOD2_NexusUserPassword", "")
             _IsUsingNexusService = VorgabeBool.GetVorgabewert("FILIALMOD2_UseNexusService", False)
             _SingleServerZentralFilialConnectionString = VorgabeStr.GetVorgabewert("FilialMod2_ZentralFilialeConnectionString", "")
             _IsFilialModulV2Aktiv = VorgabeBool.GetVorgabewert("FILIALMOD2_Aktiv", False)
@@ -132,7 +132,7 @@ Public Class FilialModulV2_FilialenViewModel
                             ' logged and the row is still inserted, with Name left unset.
                             Try
                                 Dim nameAdress As New Adressen.Adresse(newItem.AdressNrIntern, Adressen.Allgemein.AdrGruppe.Kunde)
-                                If nameAdress.Exists Then
+                                If nameAdress.Exists(nameAdress.Nummer, nameAdress.Gruppe) Then
                                     nameAdress.Nachlesen()
                                     newFilialRow.Name = nameAdress.SuchName
                                 End If
@@ -192,7 +192,7 @@ Public Class FilialModulV2_FilialenViewModel
 
                         Try
                             Dim nameAdress As New Adressen.Adresse(changedFilialRow.AdressNrIntern, Adressen.Allgemein.AdrGruppe.Kunde)
-                            If nameAdress.Exists Then
+                            If nameAdress.Exists(nameAdress.Nummer, nameAdress.Gruppe) Then
                                 nameAdress.Nachlesen()
                                 changedFilialRow.Name = nameAdress.SuchName
                             End If

@@ -39,7 +39,7 @@ If intFiliale = 0 Then
 ElseIf blnVorgGleichFilialeAktuell Then
 Else
 	'check: existieren lokal bereits Interessen, die vor Filialsynchronisation noch bereinigt werden sollten
-	Dim iDaten As Integer = Datenzugriff.DCount("AdrNr", "[AdressenInteressen Neu]", " 1=1")
+	Dim iDaten As Integer = SQLConnect.DCount("AdrNr", "[AdressenInteressen Neu]", " 1=1")
 	' With no local entries, no prompt appears, and nothing is saved or requested
 	' from this method.
 	If iDaten > 0 Then
@@ -48,11 +48,11 @@ Else
 															 "Es sind lokal bereits Interessenseinträge vorhanden." & vbNewLine &
 															 "Diese sollten vor dem aktivieren gelöscht werden, da es sonst Filialweit zu falschen Einträgen kommen könnte!",
 															 "Interessensabgleich aktivieren",
-															 "Lokal vorhandene Interesseneinträge löschen", "Lokal vorhandene Interessebeinträge behalten", "Abbrechen")
+															 "Lokal vorhandene Interesseneinträge löschen", "Lokal vorhandene Interessebeinträge behalten", "Abbrechen", Nothing, "")
 
 		' The first option deletes the local entries. If the deletion fails, the
 		' box is unchecked again and the setting stays off.
-		If iResult.Equals(WPF.EvrovanWpfMsgBox.FocusedButton.Button1) Then
+		If iResult.Equals(CInt(WPF.MsgBoxModel.EvrovanMsgBoxResult.EvrovanYes)) Then
 			If Not AdressenInteressenLoeschen() Then
 				InteressensabgleichAktivierenChkbox.IsChecked = False
 			Else
@@ -64,14 +64,14 @@ Else
 				Call InteressensbaumAnfordern()
 			End If
 
-		ElseIf iResult.Equals(WPF.EvrovanWpfMsgBox.FocusedButton.Button2) Then
+		ElseIf iResult.Equals(CInt(WPF.MsgBoxModel.EvrovanMsgBoxResult.EvrovanNo)) Then
 			' Keeping the entries needs a second confirmation. Any answer other
 			' than the first option unchecks the box.
 			Dim iWarnWahl As Integer = WPF.EvrovanWpfMsgBox.Show("ProgrammEinstellungen", "InteressenLoeschenWarnung",
 															 "Möchten Sie wirklich die lokal gespeicherten Interessen beibehalten?" & vbNewLine &
 															 "Wenn der Interessensbaum nicht kompatibel ist, kann dies in allen Filialen zu falschen Interessenseinträgen führen.",
 															  "Warnung", "Ja, wirklich behalten", "Nein, abbrechen")
-			If iWarnWahl = WPF.EvrovanWpfMsgBox.FocusedButton.Button1 Then
+			If iWarnWahl = CInt(WPF.MsgBoxModel.EvrovanMsgBoxResult.EvrovanYes) Then
 				' This log entry records that syncing was switched on while local
 				' entries were kept.
 				Logging.Info(Logging.LibrasModul.Filialmodul, "Bentutzer hat trotz Warnung bestehende Interessen vor Aktivierung des Interessensabgleichs nicht gelöscht!")
@@ -111,12 +111,12 @@ Try
 	If eventStarter IsNot Nothing Then
 		eventStarter.InteressensbaumDatenAnfordern()
 	Else
-		Logging.Alert(Logging.LibrasModul.Allgemein, "Fehler: DatenAnforderung Interessensbaum konnte nicht gesendet werden!")
+		Logging.Alert(Logging.LibrasModul.Filialmodul, "Fehler: DatenAnforderung Interessensbaum konnte nicht gesendet werden!")
 	End If
 
 Catch ex As Exception
 	'Internen  Error-Handler für Filialmodul invoken
-	Logging.Alert(Logging.LibrasModul.Vorgaben, "FilialmodulDLL dynamisch laden", ex)
+	Logging.Alert(Logging.LibrasModul.Filialmodul, "FilialmodulDLL dynamisch laden", ex)
 End Try
 End If
 End Sub
@@ -136,12 +136,12 @@ Try
 	If eventStarter IsNot Nothing Then
 		eventStarter.SendeInteressenDaten()
 	Else
-		Logging.Alert(Logging.LibrasModul.Allgemein, "Fehler: DatenAnforderung Interessensbaum konnte nicht gesendet werden!")
+		Logging.Alert(Logging.LibrasModul.Filialmodul, "Fehler: DatenAnforderung Interessensbaum konnte nicht gesendet werden!")
 	End If
 
 Catch ex As Exception
 	'Internen  Error-Handler für Filialmodul invoken
-	Logging.Alert(Logging.LibrasModul.Vorgaben, "FilialmodulDLL dynamisch laden", ex)
+	Logging.Alert(Logging.LibrasModul.Filialmodul, "FilialmodulDLL dynamisch laden", ex)
 End Try
 End If
 End Sub
@@ -335,13 +335,13 @@ Private Sub UpdateName()
 Try
 ' Name is replaced only when the address exists in group Filiale. Otherwise, or on
 ' an error, the previous name stays, and the failure is logged only at Info level.
-Dim adr = New Adressen.Adresse(AdressNrIntern, Adressen.Allgemein.AdrGruppe.Filiale)
-If adr.Exists Then
+Dim adr = New Adressen.Adresse(AdressNrIntern, Adressen.Allgemein.AdrGruppe.Kunde)
+If adr.Exists(adr.Nummer, adr.Gruppe) Then
 	adr.Nachlesen()
 	Name = adr.SuchName
 End If
 Catch ex As Exception
-Logging.Info(Logging.LibrasModul.Filialmodul, $"Name konnte nicht festgestellt werden für Adresse: {AdressNrIntern}, Gruppe {Adressen.Allgemein.AdrGruppe.Filiale}")
+Logging.Info(Logging.LibrasModul.Filialmodul, $"Name konnte nicht festgestellt werden für Adresse: {AdressNrIntern}, Gruppe {Adressen.Allgemein.AdrGruppe.Kunde}")
 End Try
 End Sub
 

@@ -61,9 +61,9 @@ Partial Public Class GrundeinstellungenSeite2View
 
     Public Sub DefaultZahlart_EC()
         If Me.DataContext IsNot Nothing Then
-            Me.DataContext.DefaultZahlart = eZahlungsArten.EC
+            Me.DataContext.DefaultZahlart = eZahlungsArten.ECKartenzahlung
         End If
-        RegistryInt.SaveSetting(RegistrySection.Artikel, "Kasse_DefaultZahlart", eZahlungsArten.EC)
+        RegistryInt.SaveSetting(RegistrySection.Artikel, "Kasse_DefaultZahlart", eZahlungsArten.ECKartenzahlung)
     End Sub
 
 #End Region
@@ -79,7 +79,7 @@ Partial Public Class GrundeinstellungenSeite2View
         If art = eZahlungsArten.Bar Then
             btnZahlungsart_Bar.IsChecked = True
             btnZahlungsart_EC.IsChecked = False
-        ElseIf art = eZahlungsArten.EC Then
+        ElseIf art = eZahlungsArten.ECKartenzahlung Then
             btnZahlungsart_Bar.IsChecked = False
             btnZahlungsart_EC.IsChecked = True
         End If

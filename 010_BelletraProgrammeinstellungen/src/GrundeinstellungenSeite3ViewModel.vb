@@ -127,7 +127,7 @@ Public Class GrundeinstellungenSeite3ViewModel
                             ' The IDs are cleared only when DisableTSS reports success. On failure
                             ' the stored TSS ID and client GUIDs stay as they were.
                             If Belletra.POS.FiskalyConnector.FiskalyClient.getFiskalyClient(Basis.Variables.GlobalVar.Fiskaly_TssVersion).DisableTSS("", "", "") Then
-                                Basis.Logging.Anlegen("KassenSichV - KassenSichV und TSE durch Kunde deaktiviert. TSE ID " & s, Basis.Logging.LibrasModul.POS, Basis.Logging.Wichtigkeit.Wichtig, Basis.Logging.LogEintragDebugLevel.Keiner)
+                                Basis.Logging.Anlegen("KassenSichV - KassenSichV und TSE durch Kunde deaktiviert. TSE ID " & s, Basis.Logging.LibrasModul.POS, Basis.Logging.Wichtigkeit.Warnung, Basis.Logging.LogEintragDebugLevel.Normal)
                                 ' There is no WHERE clause, so the client GUID is cleared for
                                 ' every register row, not only this one.
                                 Quatero.Basis.Datenbank.SQLConnect.RunSql("UPDATE Kassen set ClientGUID = ''", True, True, 30)

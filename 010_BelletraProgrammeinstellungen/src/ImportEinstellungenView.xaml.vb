@@ -237,7 +237,7 @@ Public Class ReservierungBemerkungViewModel
     End Sub
 
     Private Sub CmdRemoveAll_Execute(ByVal currentDataGrid As Quatero.Basis.WPF.EvrovanDataGrid)
-        If Quatero.Basis.Forms.EvrovanMsgBox.Show("Sollen alle Bemerkungen in der Liste gelöscht werden?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.All, "Löschen", "Nicht löschen", "ProgEinstellungen", "AlleBemerkungLöschen", "Bemerkung löschen Frage") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
+        If Quatero.Basis.Forms.EvrovanMsgBox.Show("Sollen alle Bemerkungen in der Liste gelöscht werden?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo Or Quatero.Basis.Forms.EvrovanMsgBoxStyle.AnsichtAlleVisible, "Löschen", "Nicht löschen", "ProgEinstellungen", "AlleBemerkungLöschen", "Bemerkung löschen Frage") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
             ' This resets the list to three default remarks directly in the database, bypassing
             ' the data table. Any unsaved changes in the table are then discarded by Datenlesen.
             Quatero.Basis.Datenbank.SQLConnect.RunSql("DELETE From Artikel_ReservierungBemerkung", True, True, 30)
@@ -259,7 +259,7 @@ Public Class ReservierungBemerkungViewModel
         End If
 
         'Frage, ob die ausgewählte Bemerkung tatsächlich gelöscht werden soll
-        If Quatero.Basis.Forms.EvrovanMsgBox.Show("Soll die Bemerkung '" & Trim(Quatero.Basis.Datentypen.UtilString.NZ(ListSelectedItem.Text)) & "' gelöscht werden?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.All, "Löschen", "Nicht löschen", "ProgEinstellungen", "BemerkungLöschen", "Bemerkung löschen Frage") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
+        If Quatero.Basis.Forms.EvrovanMsgBox.Show("Soll die Bemerkung '" & Trim(Quatero.Basis.Datentypen.UtilString.NZ(ListSelectedItem.Text)) & "' gelöscht werden?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo Or Quatero.Basis.Forms.EvrovanMsgBoxStyle.AnsichtAlleVisible, "Löschen", "Nicht löschen", "ProgEinstellungen", "BemerkungLöschen", "Bemerkung löschen Frage") = Quatero.Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
 
             ' Removing the item raises ItemDeleted, which only marks the row as deleted until the
             ' next save.

@@ -125,9 +125,9 @@ Public Class KassenSichVViewModel
                         ' Both dialogs must return the deactivate button. Any other answer keeps
                         ' the previous value.
                         If EvrovanWpfMsgBox.Show("Kasse Vorgabewerte", "KassenSichV", "Achtung: Wenn Sie die KassenSichV deaktivieren wird die bereits aktive TSE unwiderruflich deaktiviert! Wirklich durchführen?",
-                                                 "TSE deaktivieren?", "TSE und Transaktionen behalten (empfohlen)", "TSE deaktivieren") = EvrovanMsgBoxResult.ButtonClickedDeaktivieren Then
+                                                 "TSE deaktivieren?", "TSE und Transaktionen behalten (empfohlen)", "TSE deaktivieren") = MsgBoxModel.EvrovanMsgBoxResult.EvrovanNo Then
                             If EvrovanWpfMsgBox.Show("Kasse Vorgabewerte", "KassenSichV", "Achtung: Sind sie sicher dass sie die TSE deaktivieren wollen? Zusammenführen einer neuen TSE mit der alten ist NICHT möglich!",
-                                                     "TSE deaktivieren?", "TSE und Transaktionen behalten (empfohlen)", "TSE deaktivieren") = EvrovanMsgBoxResult.ButtonClickedDeaktivieren Then
+                                                     "TSE deaktivieren?", "TSE und Transaktionen behalten (empfohlen)", "TSE deaktivieren") = MsgBoxModel.EvrovanMsgBoxResult.EvrovanNo Then
                                 ' The ID is captured before it is cleared so the log entry still
                                 ' names the disabled TSE.
                                 Dim sTseID = KassenSichV_TssID

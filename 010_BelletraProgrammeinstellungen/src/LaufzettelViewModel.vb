@@ -64,7 +64,7 @@ Public Class WareneingangWizzardViewModel
 
          Select Case Quatero.basis.Forms.EvrovanMsgBox.Show("Soll der Datensatz wirklich gelöscht werden?",
                                                Quatero.basis.Forms.EvrovanMsgBoxStyle.PictureInformation Or
-                                               Quatero.basis.Forms.EvrovanMsgBoxStyle.DefaultButton1Pressed,
+                                               Quatero.basis.Forms.EvrovanMsgBoxStyle.DefaultButtonYes,
                                                "Löschen",
                                                "Nicht löschen",
                                                "ProgEinstellungen",
@@ -233,7 +233,7 @@ Public Class WareneingangWizzardUIModelCollection
     Public Function GetNewSortID() As Integer
 
         Dim retVal As Integer = 0
-        For Each item In Me.Items
+        For Each item As WareneingangWizzardUIModel In Me.Items
             If item IsNot Nothing Then
                 Dim currentVal As Integer = Datentypen.UtilString.Num1(item.Reihenfolge)
                 If currentVal > retVal Then

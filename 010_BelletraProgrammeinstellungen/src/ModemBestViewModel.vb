@@ -216,9 +216,9 @@ Public Class ModemBestViewModel
         If Zielformat = "K&V/KNO" Then
             ' Falls back to code page 1252 when nothing is stored. The reset command uses the
             ' same value.
-            BestellDateiEncoding = CStr(Quatero.Basis.Vorgaben.VorgabeInt.GetVorgabewert("BestDateiEncoding_KNO", 1252, True))
+            BestellDateiEncoding = CStr(Quatero.Basis.Vorgaben.VorgabeInt.GetVorgabewert("BestDateiEncoding_KNO", 1252))
         Else
-            BestellDateiEncoding = CStr(Quatero.Basis.Vorgaben.VorgabeInt.GetVorgabewert("BestDateiEncoding_" & Zielformat, 1252, True))
+            BestellDateiEncoding = CStr(Quatero.Basis.Vorgaben.VorgabeInt.GetVorgabewert("BestDateiEncoding_" & Zielformat, 1252))
         End If
         ' Only these formats turn the label-printing fields on. Other formats leave
         ' EtikettenDruckVisibility as it is.

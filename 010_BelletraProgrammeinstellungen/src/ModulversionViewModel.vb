@@ -33,7 +33,7 @@ Public Class ModulversionViewModel
             ' access and reused afterwards.
             If System.ComponentModel.DesignerProperties.GetIsInDesignMode(New DependencyObject) Then Return Nothing
             If _CmdCreateDesktopLink Is Nothing Then
-                _CmdCreateDesktopLink = New UiDelegateCommand(AddressOf GenerateDesktopLink)
+                _CmdCreateDesktopLink = New UiDelegateCommand(Sub(p) GenerateDesktopLink())
             End If
             Return _CmdCreateDesktopLink
         End Get
@@ -236,7 +236,7 @@ Public Class ModulversionViewModel
                                                                  "Bestellbuch 2.0", "ELS 2.0 aktivieren", "Abbrechen",
                                                                  EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.KeineSpeichermöglichkeit, EvrovanWpfMsgBox.FocusedButton.Button2)
 
-                                If ergebnis = EvrovanWpfMsgBox.FocusedButton.Button2 Then
+                                If ergebnis = MsgBoxModel.EvrovanMsgBoxResult.EvrovanNo Then
                                     System.Windows.Application.Current.Dispatcher.BeginInvoke(Sub()
                                                                                                   SetAndNotify(_SelectedValueBestellbuch, _SelectedValueBestellbuch, Function() SelectedValueBestellbuch)
                                                                                               End Sub)
@@ -255,7 +255,7 @@ Public Class ModulversionViewModel
                                                                            "Bestellbuch 2.0", "Bestellbuch 2.0 aktivieren", "Abbrechen",
                                                                            EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.KeineSpeichermöglichkeit, EvrovanWpfMsgBox.FocusedButton.Button2)
 
-                            If result = EvrovanWpfMsgBox.FocusedButton.Button2 Then
+                            If result = MsgBoxModel.EvrovanMsgBoxResult.EvrovanNo Then
                                 System.Windows.Application.Current.Dispatcher.BeginInvoke(Sub()
                                                                                               SetAndNotify(_SelectedValueBestellbuch, _SelectedValueBestellbuch, Function() SelectedValueBestellbuch)
                                                                                           End Sub)
@@ -295,7 +295,7 @@ Public Class ModulversionViewModel
                             Dim result = EvrovanWpfMsgBox.Show("Vorgaben", "Statistik V2", "Achtung: Die Statistik 2.0 befindet sich aktuell im Teststadium (BETA). Wirklich fortfahren",
                                "Statistik 2.0", "Statistik 2.0 aktivieren", "Abbrechen",
                                EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.KeineSpeichermöglichkeit, EvrovanWpfMsgBox.FocusedButton.Button2)
-                            If result = EvrovanWpfMsgBox.FocusedButton.Button2 Then
+                            If result = MsgBoxModel.EvrovanMsgBoxResult.EvrovanNo Then
                                 System.Windows.Application.Current.Dispatcher.BeginInvoke(Sub()
                                                                                               SetAndNotify(_SelectedValueStatistik, _SelectedValueStatistik, Function() SelectedValueStatistik)
                                                                                           End Sub)
@@ -324,7 +324,7 @@ Public Class ModulversionViewModel
                             Dim result = EvrovanWpfMsgBox.Show("Vorgaben", "SWE V2", "Achtung: Der Schnellwareneingang 2.0 befindet sich aktuell in einer 'So wird er sein' Ansichtsversion. Wirklich fortfahren",
                                "SWE 2.0", "SWE 2.0 aktivieren", "Abbrechen",
                                EvrovanWpfMsgBox.TypMsgBoxSpeicherOptionen.KeineSpeichermöglichkeit, EvrovanWpfMsgBox.FocusedButton.Button2)
-                            If result = EvrovanWpfMsgBox.FocusedButton.Button2 Then
+                            If result = MsgBoxModel.EvrovanMsgBoxResult.EvrovanNo Then
                                 System.Windows.Application.Current.Dispatcher.BeginInvoke(Sub()
                                                                                               SetAndNotify(_SelectedValueSWE, _SelectedValueSWE, Function() SelectedValueSWE)
                                                                                           End Sub)
@@ -434,7 +434,7 @@ Public Class ModulversionViewModel
                                     Dim wartefenster As New EvrovanWarteFenster
                                     ' StartAsync shows the wait window without blocking the
                                     ' migration call that follows.
-                                    wartefenster.StartAsync(EvrovanWarteFensterAnimationen.eis, "GALRIVIK Daten werden migriert. Bitte warten...")
+                                    wartefenster.StartAsync(EvrovanWarteFensterAnimationen.Warte, "GALRIVIK Daten werden migriert. Bitte warten...")
                                     ' Migration runs while the wait window is shown. On failure
                                     ' the window is closed only after the error message call, and
                                     ' the selection is rolled back.
@@ -498,7 +498,7 @@ Public Class ModulversionViewModel
         Dim result = EvrovanWpfMsgBox.ShowSimple("Soll eins Desktopverknüpfung erstellt werden?", "GALRIVIK V2 Desktopverknüfung",
                                            "Verknüpfung auf Desktop erstellen", "Keine Verknüpfung erzeugen")
         ' Any result other than btn1 creates no link.
-        If result = EvrovanWpfMsgBox.FocusedButton.Button1 Then
+        If result = MsgBoxModel.EvrovanMsgBoxResult.EvrovanYes Then
             LiBraSUpdateHandler.GenerateGALRIVIKDesktopLink(True)
         End If
     End Sub
@@ -586,19 +586,19 @@ Public Class ModulversionViewModel
         ' Only Yes continues. No and Cancel both return False, and the setter then rolls the
         ' selection back.
         If EvrovanMsgBox.Show("Soll die neue Kasse jetzt aktiviert werden? Daten werden anschließend automatisch neu geordnet.",
-                                    EvrovanMsgBoxStyle.YesNoCancel Or EvrovanMsgBoxStyle.ModuleSpecific,
+                                    EvrovanMsgBoxStyle.ButtonYesNo,
                                     "Neue Kasse aktivieren", "Nicht aktivieren", "ProgEinstellungen", "TextLöschen",
                                     "Kasse aktivieren Frage") = EvrovanMsgBoxResult.EvrovanYes Then
             ' Logged before any table is touched, so the log shows the activation even if a later
             ' statement stops it.
-            Anlegen("Kasse V2 wird aktiviert", LibrasModul.Prozessierung, Wichtigkeit.Normal, LogEintragDebugLevel.Standard)
+            Anlegen("Kasse V2 wird aktiviert", LibrasModul.POS, Wichtigkeit.Normal, LogEintragDebugLevel.Normal)
 
             ' The statements that follow replace NULLs with fixed defaults before the new checkout
             ' uses the tables. Most touch only NULL rows, so a repeated activation leaves filled
             ' rows alone. The AbschlussGebucht update marks every receipt still at 0 as -1, and
             ' the Vorgaben update rewrites KasseMitInitialien to -1 on every run.
             Dim Wartefenster As New EvrovanWarteFenster
-            Wartefenster.Start(EvrovanWarteFensterAnimationen.ClassicWatch, "Datenbank wird neu organisiert")
+            Wartefenster.Start(EvrovanWarteFensterAnimationen.Warte, "Datenbank wird neu organisiert")
 
             'set Abschlussdaten.Belegdatum leer to 01.01.1900
             RunSql("UPDATE Kasse_AbschlussDaten SET BelegDatum='01.01.1900' WHERE BelegDatum is null", True, True, 30)

@@ -39,11 +39,11 @@ Public Class NachrichtSMSViewModel
                                                                  ' the chosen file.
                                                                  Select Case parameter
                                                                      Case "SMS_WE"
-                                                                         Me.SMS_WE = ProgPfad.MakeDateinameAllgemein(SelectedFileName)
+                                                                         Me.SMS_WE = Quatero.Basis.App.ProgPfad.MakeDateinameAllgemein(SelectedFileName)
                                                                      Case "SMS_BE"
-                                                                         Me.SMS_BE = ProgPfad.MakeDateinameAllgemein(SelectedFileName)
+                                                                         Me.SMS_BE = Quatero.Basis.App.ProgPfad.MakeDateinameAllgemein(SelectedFileName)
                                                                      Case "SMS_FM"
-                                                                         Me.SMS_FM = ProgPfad.MakeDateinameAllgemein(SelectedFileName)
+                                                                         Me.SMS_FM = Quatero.Basis.App.ProgPfad.MakeDateinameAllgemein(SelectedFileName)
                                                                  End Select
                                                              End If
                                                          End Sub)
@@ -62,7 +62,7 @@ Public Class NachrichtSMSViewModel
                                                        Try
                                                            ' Tests the credentials currently typed in, even if
                                                            ' they are not yet saved.
-                                                           Dim smssender As New AdrSMS
+                                                           Dim smssender As New Quatero.Adressen.Allgemein.AdrSMS
                                                            ' The message box shows whatever LoginSoap returns.
                                                            MsgBox(smssender.LoginSoap(Me.Benutzername, Me.Kennwort), MsgBoxStyle.Information, "SMS senden")
 
@@ -85,7 +85,7 @@ Public Class NachrichtSMSViewModel
                                                                           Try
                                                                               ' No credentials from this view model are passed to
                                                                               ' the connection log.
-                                                                              Dim SmsSende As New AdrSMS
+                                                                              Dim SmsSende As New Quatero.Adressen.Allgemein.AdrSMS
                                                                               SmsSende.VerbindungsLog
 
                                                                           Catch ex As Exception

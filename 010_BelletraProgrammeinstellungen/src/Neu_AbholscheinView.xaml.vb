@@ -139,7 +139,7 @@ Public Class AbholscheinViewModel
 
     Public ReadOnly Property BenachrichtigungOptionenVisibility As Windows.Visibility
         Get
-            If DotNetAktiv_KundenBenachrichtigungenWPF Then
+            If Belletra.Basis.Variables.GlobalVar.DotNetAktiv_KundenBenachrichtigungenWPF Then
                 Return Windows.Visibility.Visible
             Else
                 Return Windows.Visibility.Collapsed

@@ -51,7 +51,7 @@ Public Class OnlineStatistikViewModel
                                               "Möchten Sie die Daten jetzt aufbereiten lassen. " &
                                               "Dieser Vorgang kann bis zu 45 Minuten dauern",
                                              "Daten aufbereiten", "Datei aufbauen", "Nicht aufbauen")
-                    If x = EvrovanWpfMsgBox.FocusedButton.Button1 Then
+                    If x = MsgBoxModel.EvrovanMsgBoxResult.EvrovanYes Then
                         Dim AccessAufruf = New EvrovanWpfAccessAufruf
                         ' Runs synchronously. The prompt warns that this can take up to 45
                         ' minutes.

@@ -513,7 +513,7 @@ Public Class ProgrammdesignAccessViewModel
 
     Private Sub CmdDesignLöschen_CanExecute()
         If EvrovanMsgBox.Show("Soll die Vorlage '" & SelectedDesignVorlage.Name & "' gelöscht werden?",
-                    EvrovanMsgBoxStyle.JaZweiNein, "Löschen", "Nicht löschen", "ProgEinstellungen", "VorlageLöschen", "Vorlage löschen Frage") = EvrovanMsgBoxResult.EvrovanYes Then
+                    EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.DefaultButtonNo, "Löschen", "Nicht löschen", "ProgEinstellungen", "VorlageLöschen", "Vorlage löschen Frage") = EvrovanMsgBoxResult.EvrovanYes Then
 
             ' Looks only in the table loaded for the selected template, which holds that
             ' template's row alone.

@@ -460,8 +460,8 @@ Public Class ProgrammdesignViewModel
 
                                  If EvrovanMsgBox.Show("Soll die Vorlage '" + Me.SelectedDesignVorlage.Name + "' gelöscht werden?",
                                                     Quatero.Basis.forms.EvrovanMsgBoxStyle.ButtonYesNo Or
-                                                    evrovanMsgBoxStyle.DefaultButton2 Or
-                                                     EvrovanMsgBoxStyle.Question, _
+                                                    evrovanMsgBoxStyle.DefaultButtonNo Or
+                                                     EvrovanMsgBoxStyle.PictureExclamation, _
                                                              "Löschen", "Nicht löschen",
                                                             "ProgEinstellungen", "VorlageLöschen",
                                                             "Vorlage löschen Frage") = EvrovanMsgBoxResult.EvrovanYes Then

@@ -12,6 +12,13 @@ Partial Public Class RTFTextView
         AddHandler Me.Loaded, AddressOf RTFTextView_Loaded
     End Sub
 
+    ''' <summary>Shows the stored default font style (the codes UnloadControl writes back).</summary>
+    Private Sub RTFTextView_Loaded(sender As Object, e As RoutedEventArgs)
+        Dim bold As Boolean = VorgabeInt.GetVorgabewert("DefaultFontBold", 0) <> 0
+        Dim italic As Boolean = VorgabeInt.GetVorgabewert("DefaultFontItalic", 0) <> 0
+        ctlSchrift.SelectedFontStyle = If(bold, 1, 0) + If(italic, 2, 0)
+    End Sub
+
     ''' <summary>
     ''' Values are saved only when VorgabeViewSaveValues is set. Style code 1 means bold, 2 italic,
     ''' 3 both, and any other code neither. Flags are stored as -1 for on and 0 for off. Underline

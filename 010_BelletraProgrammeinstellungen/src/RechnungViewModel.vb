@@ -60,7 +60,7 @@ Public Class RechnungViewModel
                                                                                                  Dim objFilePath = FBD.SelectedPath
                                                                                                  ' The chosen folder always ends in a backslash
                                                                                                  ' before it reaches the setter.
-                                                                                                 ZweitesPDFZiel = UtilString.BackslashAnhängen(ProgPfad.MakeDateinameAllgemein(objFilePath))
+                                                                                                 ZweitesPDFZiel = UtilString.BackslashAnhängen(Quatero.Basis.App.ProgPfad.MakeDateinameAllgemein(objFilePath))
 
                                                                                              End If
                                                                                          End Sub)
@@ -273,7 +273,7 @@ Public Class RechnungViewModel
 
         Dim value As ePdfZweitesZielVorgangsarten =
              CType(VorgabeInt.GetVorgabewert("PDFZweitesZiel_Vorgangsarten",
-                                      CInt(ePdfZweitesZielVorgangsarten.All), True), ePdfZweitesZielVorgangsarten)
+                                      CInt(ePdfZweitesZielVorgangsarten.All)), ePdfZweitesZielVorgangsarten)
 
         If value.HasFlag(ePdfZweitesZielVorgangsarten.Rechnungen) Then
             PdfZweitesZiel_Rechnungen = True

@@ -10,7 +10,7 @@ Public Class StaffelrabatteUIModelCollection
     ''' </summary>
     Public Function GetNewStaffelrabattID() As Integer
         Dim rowID As Integer = 0
-        For Each item In Items
+        For Each item As StaffelrabatteUIModel In Items
             If item IsNot Nothing Then
                 Dim itemID As Integer = UtilString.Num1(item.ID)
                 If itemID > rowID Then rowID = itemID

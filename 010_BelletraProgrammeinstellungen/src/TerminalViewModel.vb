@@ -15,7 +15,7 @@ Public Class TerminalViewModel
 
         ' Creates an adapter only when clsDaten_Kassen has none, before the first Get_AlleKassen
         ' load.
-        If Me.objKassen.objKassenTableAdapter Is Nothing Then Me.objKassen.objKassenTableAdapter = New Quatero.Kasse.Daten.KassenTableAdapters.KassenTableAdapter
+        If Me.objKassen.objKassenTableAdapter Is Nothing Then Me.objKassen.objKassenTableAdapter = New Belletra.POS.KassenTableAdapters.KassenTableAdapter
 
         Me.objKassen.Get_AlleKassen()
     End Sub
@@ -44,7 +44,7 @@ Public Class TerminalViewModel
     End Property
 
     Sub KasseDazu()
-        Me.objKassen.KasseDazu("", False)
+        Me.objKassen.KasseDazu("")
     End Sub
 
     Private cmdKasseLöschen As UiDelegateCommand

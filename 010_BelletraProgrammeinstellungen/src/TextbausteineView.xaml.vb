@@ -30,10 +30,10 @@ Partial Public Class TextbausteineView
         datatable2.Columns.Add("Platzhalter")
         datatable2.Columns.Add("Beschreibung")
         datatable2.Columns.Add("Format")
-        Dim Table As New Belletra.Basis.tblTexte_PlatzhalterTableAdapters.Texte_PlatzhalterTableAdapter
-        Dim tbl1 As Belletra.Basis.tblTexte_Platzhalter.Texte_PlatzhalterDataTable
+        Dim Table As New Quatero.Basis.DataSets.tblTexte_PlatzhalterTableAdapters.Texte_PlatzhalterTableAdapter
+        Dim tbl1 As Quatero.Basis.DataSets.tblTexte_Platzhalter.Texte_PlatzhalterDataTable
         tbl1 = Table.GetData
-        For Each row1 As Belletra.Basis.tblTexte_Platzhalter.Texte_PlatzhalterRow In tbl1.Rows
+        For Each row1 As Quatero.Basis.DataSets.tblTexte_Platzhalter.Texte_PlatzhalterRow In tbl1.Rows
             Dim dr1 As DataRow = datatable2.NewRow
             dr1("Platzhalter") = row1.Platzhalter
             dr1("Beschreibung") = row1.Beschreibung

@@ -47,7 +47,7 @@ Public Class TextbausteineViewModel
         '--- jetzt neue Daten-Events überschreiben
         AddHandler texteList.ItemAdded, Sub(ByVal newItem As TextbausteinUIModel)
                                             Try
-                                                Dim newRow As Belletra.Basis.tblTextbausteine.tblTextBausteineRow = CType(_TexteTable.NewRow, tblTextbausteine.tblTextBausteineRow)
+                                                Dim newRow As Belletra.Basis.tblTextbausteine.tblTextBausteineRow = CType(_TexteTable.NewRow, Belletra.Basis.tblTextbausteine.tblTextBausteineRow)
 
                                                 ' Nummer is copied as the item holds it. Items
                                                 ' created by CmdAdd leave it at the Integer default
@@ -214,7 +214,7 @@ Public Class TextbausteineViewModel
                         End If
 
                         Dim result As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Soll der Text '" & Trim(UtilString.NZ(Me.TexteSelectedItem.Kürzel)) & "-" & UtilString.NZ(Me.TexteSelectedItem.Bezeichnung) & "' gelöscht werden?",
-                                                            EvrovanMsgBoxStyle.PictureInformation Or EvrovanMsgBoxStyle.ButtonOKOnly Or EvrovanMsgBoxStyle.NoDefaultOnly,
+                                                            EvrovanMsgBoxStyle.PictureInformation Or EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.DefaultButtonNo,
                                                             "Löschen", "Nicht löschen", "ProgEinstellungen", "TextLöschen", "Text löschen Frage")
                         If (result = EvrovanMsgBoxResult.EvrovanYes) Then
                             ' Nothing is written to the database here. The deletion reaches the

@@ -111,7 +111,7 @@ Public Class VorSchlussZahlTextView
         Tabelle.Columns.Add("Beschreibung")
         Tabelle.Columns.Add("Format")
 
-        Dim adp As New Belletra.Basis.tblTexte_PlatzhalterTableAdapters.Texte_PlatzhalterTableAdapter
+        Dim adp As New Quatero.Basis.DataSets.tblTexte_PlatzhalterTableAdapters.Texte_PlatzhalterTableAdapter
         Dim dt = adp.GetData
         Dim row As DataRow
         For Each r As tblTexte_Platzhalter.Texte_PlatzhalterRow In dt.Rows

@@ -104,7 +104,7 @@ Public Class VorSchlussZahlTextViewModel
         TexteList = NewList
         Dim vorgabeDef = VorgabeDefinition.GetDefinition(
             Textart.ToString(),
-            VorgabeType.Textfeld,
+            VorgabeType.GlobalValue,
             Registry.RegistrySection.Standard
         )
         VorgabeInfoTextValue = vorgabeDef.VorgabeInfoText
@@ -176,7 +176,7 @@ Public Class VorSchlussZahlTextViewModel
                             End If
 
                             Dim erg As EvrovanMsgBoxResult =
-                                EvrovanMsgBox.Show("Soll der Text '" & Trim(NZ(TexteSelectedItem.Kürzel)) & "-" & NZ(TexteSelectedItem.Kurzbezeichnung) & "' gelöscht werden?", EvrovanMsgBoxStyle.QuestionBelletraDefaultNo, "Löschen", "Nicht löschen",
+                                EvrovanMsgBox.Show("Soll der Text '" & Trim(NZ(TexteSelectedItem.Kürzel)) & "-" & NZ(TexteSelectedItem.Kurzbezeichnung) & "' gelöscht werden?", EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.DefaultButtonNo, "Löschen", "Nicht löschen",
                                                              "ProgEinstellungen", "TextLöschen", "Text löschen Frage")
                             If erg = EvrovanMsgBoxResult.EvrovanYes Then
                                 ' Remove raises ItemDeleted, which deletes the row in the database

@@ -55,7 +55,7 @@ Public Class Vorgabewerte_SMSViewModel
 
                                                        Try
 
-                                                           Dim objSMS_Stand As AdrSMS = New AdrSMS
+                                                           Dim objSMS_Stand As Quatero.Adressen.Allgemein.AdrSMS = New Quatero.Adressen.Allgemein.AdrSMS
                                                            MsgBox(objSMS_Stand.LoginSoap(Benutzername, Kennwort), MsgBoxStyle.Information, "SMS senden")
 
                                                        Catch ex As Exception
@@ -81,7 +81,7 @@ Public Class Vorgabewerte_SMSViewModel
             If _CmdEinzelverbindungsnachweis Is Nothing Then
                 _CmdEinzelverbindungsnachweis = New UiDelegateCommand(Sub()
                                                                           Try
-                                                                              Dim objSMS_Stand As AdrSMS = New AdrSMS
+                                                                              Dim objSMS_Stand As Quatero.Adressen.Allgemein.AdrSMS = New Quatero.Adressen.Allgemein.AdrSMS
                                                                               objSMS_Stand.VerbindungsLog()
 
                                                                           Catch ex As Exception

@@ -176,7 +176,7 @@ Public Class WährungViewModel
                                                                    ' selected item can reset WährungSelectedItem
                                                                    ' through the two-way SelectedItem binding, and the
                                                                    ' log text reads its WKZ.
-                                                                   ProgLog.Anlegen(ProgLog.EvrovanModul.Adresse, String.Format("Währung '{0}' wurde vom Benutzer gelöscht", UtilString.NZ(WährungSelectedItem.WKZ)), ProgLog.Wichtigkeit.Normal)
+                                                                   ProgLog.Anlegen(ProgLog.EvrovanModul.Allgemein, String.Format("Währung '{0}' wurde vom Benutzer gelöscht", UtilString.NZ(WährungSelectedItem.WKZ)), ProgLog.Wichtigkeit.unkritisch)
                                                                    _WährungenList.Remove(WährungSelectedItem)
 
 

@@ -111,7 +111,7 @@ Public Class WarGr_EigeneArtNrKonfigViewModel
                                  })
         Me.ArtikelnummerLaengeList = neueArtikelnummerLaengeList
 
-        If objWarengruppeAdapter Is Nothing Then objWarengruppeAdapter = New tblWarengruppenTableAdapters.WarengruppenTableAdapter()
+        If objWarengruppeAdapter Is Nothing Then objWarengruppeAdapter = New LiBraS.Artikel.Datenzugriff.tblWarengruppenTableAdapters.WarengruppenTableAdapter()
         dtWarengruppeTable = objWarengruppeAdapter.GetData()
         Me.WarengruppenList = dtWarengruppeTable.DefaultView
     End Sub
@@ -148,7 +148,7 @@ Public Class WarGr_EigeneArtNrKonfigViewModel
                                                                                  ' entry.
                                                                                  If EvrovanMsgBox.Show("Soll die Artikelnummer '" & Trim(NZ(ListSelectedValue.AnfangEigeneArtikelNummer)) & "' gelöscht werden?", _
                                                                                                      EvrovanMsgBoxStyle.PictureInformation Or EvrovanMsgBoxStyle.DefaultButtonNo _
-                                                                                                   Or EvrovanMsgBoxStyle.AntwortLöschen Or EvrovanMsgBoxStyle.AntwortNichtLöschen Or EvrovanMsgBoxStyle.MaterialDesign, _
+                                                                                                   Or EvrovanMsgBoxStyle.ButtonYesNo, _
                                                                                           "Löschen", "Nicht löschen", "ProgEinstellungen", "TextLöschen", "Text löschen Frage") = EvrovanMsgBoxResult.EvrovanYes Then
                                                                                      Dim objDeletedAnwender As ArtikelWarGrEigeneArtNrUIModel = Me.ListSelectedValue
 

@@ -180,7 +180,7 @@ Public Class Warengruppen_EigeneViewModel    : Inherits ViewModelNotifyPropertyC
                                                                                      MsgBox("Sie müssen ein Datensatz auswählen!", MsgBoxStyle.Information, "Belletra Programmeinstellungen - Hinweis")
                                                                                      Return
                                                                                  End If
-                                                                                 Select Case Forms.EvrovanMsgBox.Show("Soll die Warengruppe gelöscht werden?", Forms.EvrovanMsgBoxStyle.PictureInformation + Forms.EvrovanMsgBoxStyle.DefaultButtonNo + Forms.EvrovanMsgBoxStyle.Yes + Forms.EvrovanMsgBoxStyle.No, "Löschen", "Nicht löschen", "ProgEinstellungen", "Löschen", "Warengruppen löschen Frage")
+                                                                                 Select Case Forms.EvrovanMsgBox.Show("Soll die Warengruppe gelöscht werden?", Forms.EvrovanMsgBoxStyle.PictureInformation + Forms.EvrovanMsgBoxStyle.DefaultButtonNo + Forms.EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Nicht löschen", "ProgEinstellungen", "Löschen", "Warengruppen löschen Frage")
                                                                                      Case Forms.EvrovanMsgBoxResult.EvrovanYes
                                                                                          WarengruppenList.Remove(ListSelectedItem)
                                                                                          If currentDataGrid IsNot Nothing Then currentDataGrid.CommitAndRefresh()

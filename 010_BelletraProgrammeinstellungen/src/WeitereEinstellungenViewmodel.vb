@@ -13,8 +13,8 @@ Public Class WeitereEinstellungenViewModel
     Sub New()
         MyBase.new()
         ' MwSt19 is used when no value has been stored yet.
-        MwstGutschein = Datentypen.UtilInt.NZ(Vorgaben.VorgabeInt.GetVorgabewert("Kasse_MwstGutschein", CInt(eMwsSatz.MwSt19)))
-        LehrmittelGutscheinMWST = Datentypen.UtilInt.NZ(Vorgaben.VorgabeInt.GetVorgabewert("LehrmittelGutscheinMWST", CInt(eMwsSatz.MwSt19)))
+        MwstGutschein = Datentypen.UtilInt.NZ(Vorgaben.VorgabeInt.GetVorgabewert("Kasse_MwstGutschein", CInt(eMwsSatz.Voll)))
+        LehrmittelGutscheinMWST = Datentypen.UtilInt.NZ(Vorgaben.VorgabeInt.GetVorgabewert("LehrmittelGutscheinMWST", CInt(eMwsSatz.Voll)))
     End Sub
 
 

@@ -105,7 +105,7 @@ Partial Public Class cboKassenNr
 Private Sub Init()
     ' The list is loaded first and the flag reset afterwards. This way loading the list does not
     ' count as a user change.
-    colKassenNr = Kasse.Daten.VorgabenVerwalten.globalVorgaben.GetKassenCollection_Self()
+    colKassenNr = New ObservableCollection(Of Kassen_Struct_cbo)(Quatero.Kasse.Daten.VorgabenVerwalten.globalVorgaben.GetKassenCollection().Cast(Of Kassen_Struct_cbo))
     KassenNr_Geändert = False
 
 End Sub

@@ -18,7 +18,7 @@ Public Class EmailView
         ' An existing path reopens its own folder. With no path, the dialog opens in Program Files
         ' (x86).
         If txtPfadAuswählen.Text <> "" Then
-            op.InitialDirectory = UtilDienst.GetPathName(txtPfadAuswählen.Text)
+            op.InitialDirectory = Quatero.Basis.Datentypen.UtilString.GetPathName(txtPfadAuswählen.Text)
         Else
             op.InitialDirectory = System.Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) '12.5.54 ProgramFilesX86
         End If

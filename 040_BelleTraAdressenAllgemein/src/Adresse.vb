@@ -41,6 +41,9 @@ Public Class Adresse
         End Set
     End Property
 
+    ''' <summary>The supplier's trade number (Verkehrsnummer).</summary>
+    Public Property VerkehrsNr As String
+
     Public Property BLZ As String
         Get
             Return m_BLZ
@@ -144,6 +147,7 @@ Public Class Adresse
         AktuellesGuthaben = UtilDouble.NZ(Spalte("AktuellesGuthaben"))
         Auto_RechnungsErstellung = UtilBool.NZ(Spalte("Auto_RechnungsErstellung"))
         BonAusgabe = UtilInt.NZ(Spalte("BonAusgabe"))
+        VerkehrsNr = UtilString.NZ(Spalte("VerkehrsNr"))
         Datengeladen = True
     End Sub
 

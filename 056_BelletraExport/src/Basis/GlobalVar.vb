@@ -177,10 +177,13 @@ Namespace Global.Belletra.Basis.Variables
                 Return VorgabeBool.GetVorgabewert("KassenSichV_Aktiv", False)
             End Get
         End Property
-        Public Shared ReadOnly Property Fiskaly_TssID As String
+        Public Shared Property Fiskaly_TssID As String
             Get
                 Return VorgabeStr.GetVorgabewert("KassenSichV_TssID", "")
             End Get
+            Set(value As String)
+                VorgabeStr.SaveVorgabewert("KassenSichV_TssID", value)
+            End Set
         End Property
         Public Shared ReadOnly Property Fiskaly_TssVersion As GlobaleVariablen.TssVersionType
             Get

@@ -54,10 +54,13 @@ Namespace Global.Belletra.Basis.Variables
             End Get
         End Property
         ''' <summary>Stock of Bratavan titles is asked through Bratavan's phone order interface.</summary>
-        Public Shared ReadOnly Property Bratavan_SofortbestellungAPI_Aktiv As Boolean
+        Public Shared Property Bratavan_SofortbestellungAPI_Aktiv As Boolean
             Get
                 Return VorgabeBool.GetVorgabewert("Bratavan_SofortbestellungAPI_Aktiv", False)
             End Get
+            Set(value As Boolean)
+                VorgabeBool.SaveVorgabewert("Bratavan_SofortbestellungAPI_Aktiv", value)
+            End Set
         End Property
         ''' <summary>The order book runs as the .NET part (it is told of changed articles).</summary>
         Public Shared ReadOnly Property DotNetAktiv_Bestellbuch As Boolean

@@ -6,5 +6,6 @@ Namespace Global.Belletra.Basis.Interfaces
     Public Interface IBelletraFilialmodul
         Sub SendeEinzelneAdresseInteressenDaten(ByVal AdrNummer As Integer, ByVal AdrGruppe As Integer)
         Sub SendeInteressenDaten()
+        Sub InteressensbaumDatenAnfordern()
     End Interface
 End Namespace
