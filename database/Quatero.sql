@@ -5271,3 +5271,462 @@ CREATE TABLE GC_Dateien (
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProgID] varchar(50) NULL, [Dateiname] nvarchar(255) NULL,
     [Groesse] int NULL, [Beschreibung] nvarchar(255) NULL, [Einspielen] bit NULL, [URL] nvarchar(255) NULL)
 GO
+-- 101 scheduler (Terminplaner): resources (pm_Objekte, columns from 027's tblpm_Objekte adapter), their kinds,
+-- group members (tpObjekt.GetGruppe/GruppenZuordnungAnlegen), the customer of an appointment
+-- (tpTermin.TerminSpeichern: VorgangNr holds the appointment's ProjektID) and the day list the calendar
+-- reads (tpConnect.GetTagesTermine): one row per booked resource of the appointments that touch the day,
+-- filtered by resource kind (0 = all) and appointment type (0 or the type 'Alle' = all).
+IF OBJECT_ID(N'dbo.pm_Objekte') IS NULL
+CREATE TABLE [dbo].[pm_Objekte] ([RessourceID] INT NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(255) NULL, [AngestelltenNr] INT NULL,
+    [Farbe] INT NULL, [TypID] INT NULL, [SortID] SMALLINT NULL, [Aktiviert] BIT NULL, [GKalenderID] NVARCHAR(255) NULL,
+    [WerVerID] INT NULL, [ProjektNr] NVARCHAR(50) NULL, [ProjektArt] NVARCHAR(1) NULL)
+GO
+IF OBJECT_ID(N'dbo.pm_Objekttypen') IS NULL
+CREATE TABLE [dbo].[pm_Objekttypen] ([TypID] INT NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(255) NULL, [Eigener] BIT NULL)
+GO
+IF OBJECT_ID(N'dbo.pm_RessGruppen') IS NULL
+CREATE TABLE [dbo].[pm_RessGruppen] ([GruppeDadID] INT NOT NULL, [GruppeSonID] INT NOT NULL, PRIMARY KEY ([GruppeDadID], [GruppeSonID]))
+GO
+IF OBJECT_ID(N'dbo.pm_TeilaufgabenKundenVerknüpfung') IS NULL
+CREATE TABLE [dbo].[pm_TeilaufgabenKundenVerknüpfung] ([VorgangNr] INT NOT NULL, [ProjektLfdNr] INT NOT NULL, [KundenNr] INT NULL)
+GO
+CREATE PROCEDURE [dbo].[TP_GetTagestermine] @TypId int, @TerminArt int, @TagesDatum datetime
+AS
+BEGIN
+    SELECT t.ProjektID, t.LfdNr, t.Beschreibung, t.Anfang, t.Ende, k.KundenNr, a.SuchName, a.Name1, a.Name2,
+        a.Straße AS Strasse, a.Ort, a.Telefon, b.RessourceID, r.VorgangNr_Regie AS VorgangNr, p.Farbe, t.SerienID AS SerienId,
+        t.ProjektNr, p.Bezeichnung AS TerminartBeschreibung, CAST(NULL AS nvarchar(20)) AS AbANummer,
+        CAST(NULL AS nvarchar(20)) AS WatNummer, t.Sachbearbeiter, t.Zuständiger,
+        CASE WHEN ISNULL(CAST(t.OutlookID AS nvarchar(255)), '') <> '' THEN 1 ELSE 0 END AS OutlookVerknuepft,
+        CASE WHEN ISNULL(CAST(b.EventID AS nvarchar(255)), '') <> '' THEN 1 ELSE 0 END AS GoogleVerknuepft,
+        CASE WHEN EXISTS (SELECT 1 FROM pm_TeilaufgabenMeldungen m WHERE m.ProjektID = t.ProjektID AND m.LfdNr = t.LfdNr) THEN 1 ELSE 0 END AS ErinnerungVorhanden
+    FROM pm_ProjektTeilaufgaben t
+        INNER JOIN pm_RessourcenBelegung b ON b.ProjektID = t.ProjektID AND b.TeilaufgabeNr = t.LfdNr
+        INNER JOIN pm_Objekte o ON o.RessourceID = b.RessourceID
+        LEFT JOIN pm_Projekte p ON p.ProjektID = t.ProjektID
+        LEFT JOIN pm_TeilaufgabenKundenVerknüpfung k ON k.VorgangNr = t.ProjektID AND k.ProjektLfdNr = t.LfdNr
+        LEFT JOIN Adressen a ON a.Nummer = k.KundenNr AND a.Gruppe = 1
+        LEFT JOIN pm_Termin_Regie_Verknüpfung r ON r.ProjektID = t.ProjektID AND r.LfdNr = t.LfdNr
+    WHERE t.Anfang < DATEADD(day, 1, @TagesDatum) AND t.Ende >= @TagesDatum
+        AND (@TypId = 0 OR o.TypID = @TypId)
+        AND (@TerminArt = 0 OR t.ProjektID = @TerminArt OR EXISTS (SELECT 1 FROM pm_Projekte x WHERE x.ProjektID = @TerminArt AND x.Bezeichnung = 'Alle'))
+    ORDER BY t.Anfang
+END
+GO
+-- 101 scheduler: the customer address of an appointment (reminder list, SMS, export, tooltip texts).
+CREATE VIEW TpAdressenView AS
+    SELECT k.VorgangNr AS ProjektID, k.ProjektLfdNr AS LfdNr, k.KundenNr, a.SuchName, a.Anrede, a.Name1, a.Name2,
+        a.Straße AS Strasse, a.PLZ, a.Ort, a.Telefon, a.Handy, a.Fax, a.Briefanrede, a.zuHänden, a.eMail, a.Fahrtzone
+    FROM pm_TeilaufgabenKundenVerknüpfung k LEFT JOIN Adressen a ON a.Nummer = k.KundenNr AND a.Gruppe = 1
+GO
+
+-- 006_QuateroKundendienst: the service batch of each workstation (KDStapelProvider, RechnerID from
+-- KD_StapelGetRechnerID): built by KD_Arbeitsaufträge_StapelErzeugen, read by KD_GetArbeitsaufträgeStapel,
+-- its due dates advanced by KD_StapelFälligkeitenHochsetzen.
+IF OBJECT_ID(N'dbo.KD_Temp_AdressenArbeitsaufträge') IS NULL
+CREATE TABLE KD_Temp_AdressenArbeitsaufträge (
+    [Sort] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerID] nvarchar(50) NOT NULL, [Selektiert] bit NULL DEFAULT (1), [Übergeben] bit NULL DEFAULT (0),
+    [AdrGruppe] int NULL, [AdrNummer] int NULL, [AusstattungsNummer] int NULL, [BaumID] int NULL, [MakroID] int NULL, [FällID] int NULL,
+    [PositionsID] int NULL, [CheckListenID] int NULL, [VertragsID] int NULL, [Fälligkeit] datetime NULL, [neue Fälligkeit] datetime NULL,
+    [Fälligkeit hochzählen] bit NULL, [FälligkeitsBezeichnung] nvarchar(255) NULL, [Wartung] bit NULL, [Rechnung] bit NULL, [Arbeitsauftrag] bit NULL,
+    [Suchname] nvarchar(255) NULL, [UnterGruppe] int NULL, [UnterGruppeText] nvarchar(255) NULL, [Anrede] nvarchar(255) NULL, [Name1] nvarchar(255) NULL,
+    [Name2] nvarchar(255) NULL, [Name3] nvarchar(255) NULL, [Straße] nvarchar(255) NULL, [Land] nvarchar(255) NULL, [PLZ] nvarchar(255) NULL,
+    [Ort] nvarchar(255) NULL, [Telefon] nvarchar(255) NULL, [Fax] nvarchar(255) NULL, [eMail] nvarchar(255) NULL, [SMS] nvarchar(255) NULL,
+    [Website] nvarchar(255) NULL, [Briefanrede] nvarchar(255) NULL, [zuHänden] nvarchar(255) NULL, [BankName] nvarchar(255) NULL, [IBAN] nvarchar(255) NULL,
+    [BIC] nvarchar(255) NULL, [BLZ] int NULL, [BankKontoNummer] nvarchar(255) NULL, [KontoInhaber] nvarchar(255) NULL, [BankeinzugText] nvarchar(255) NULL,
+    [Userdef1] nvarchar(255) NULL, [Userdef2] nvarchar(255) NULL, [Userdef3] nvarchar(255) NULL, [Userdef4] nvarchar(255) NULL, [Userdef5] nvarchar(255) NULL,
+    [Userdef6] nvarchar(255) NULL, [Userdef7] nvarchar(255) NULL, [Userdef8] nvarchar(255) NULL, [Userdef9] nvarchar(255) NULL, [Userdef10] nvarchar(255) NULL,
+    [Userdef11] nvarchar(255) NULL, [Userdef12] nvarchar(255) NULL, [VertragsBezeichnung] nvarchar(255) NULL, [VertragsAbschluss] datetime NULL,
+    [VertragsEnde] datetime NULL, [Wartungszeitraum von] datetime NULL, [Wartungszeitraum bis] datetime NULL, [ABA_Status] int NULL,
+    [Bemerkung] nvarchar(max) NULL, [AusstattungsBezeichnung] nvarchar(255) NULL, [Rech_AdrGruppe] int NULL, [Rech_AdrNummer] int NULL,
+    [Rech_Suchname] nvarchar(255) NULL, [Rech_Anrede] nvarchar(255) NULL, [Rech_Name1] nvarchar(255) NULL, [Rech_Name2] nvarchar(255) NULL,
+    [Rech_Straße] nvarchar(255) NULL, [Rech_Land] nvarchar(255) NULL, [Rech_PLZ] nvarchar(255) NULL, [Rech_Ort] nvarchar(255) NULL,
+    [Rech_Telefon] nvarchar(255) NULL, [Rech_Fax] nvarchar(255) NULL, [Rech_eMail] nvarchar(255) NULL, [Rech_SMS] nvarchar(255) NULL,
+    [Vorher anrufen Text] nvarchar(255) NULL, [Intervall] int NULL, [IntervallText] nvarchar(50) NULL, [KT_VorgangsNr] nvarchar(20) NULL,
+    [KT_AuftragsNr] nvarchar(20) NULL, [Monteur] nvarchar(255) NULL, [Sachbearbeiter] nvarchar(255) NULL, [SonderBemerkung] nvarchar(max) NULL,
+    [Post_AdrNummer] int NULL, [Post_Suchname] nvarchar(255) NULL, [Post_Anrede] nvarchar(255) NULL, [Post_Name1] nvarchar(255) NULL,
+    [Post_Name2] nvarchar(255) NULL, [Post_Straße] nvarchar(255) NULL, [Post_Land] nvarchar(255) NULL, [Post_PLZ] nvarchar(255) NULL,
+    [Post_Ort] nvarchar(255) NULL, [Post_Telefon] nvarchar(255) NULL, [Post_Fax] nvarchar(255) NULL, [Post_eMail] nvarchar(255) NULL,
+    [Post_SMS] nvarchar(255) NULL, [WoBau_AdrGruppe] int NULL, [WoBau_AdrNummer] int NULL, [WoBau_Suchname] nvarchar(255) NULL,
+    [WoBau_Anrede] nvarchar(255) NULL, [WoBau_Name1] nvarchar(255) NULL, [WoBau_Name2] nvarchar(255) NULL, [WoBau_Straße] nvarchar(255) NULL,
+    [WoBau_Land] nvarchar(255) NULL, [WoBau_PLZ] nvarchar(255) NULL, [WoBau_Ort] nvarchar(255) NULL, [WoBau_Telefon] nvarchar(255) NULL,
+    [WoBau_Fax] nvarchar(255) NULL, [WoBau_eMail] nvarchar(255) NULL, [WoBau_SMS] nvarchar(255) NULL, [Vertreten] nvarchar(255) NULL,
+    [Termin_Dauer] float NULL)
+GO
+-- KD_Arbeitsaufträge_StapelErzeugen: fills the batch of @RechnerID (emptied first unless @Anhängen).
+-- With a due-date filter (@Typ 1 service orders, 3 service invoices) one row per due date of an
+-- installation (KD_Fälligkeiten under the installation's due-date node) from @FälligDatumVon to
+-- @FälligDatumBis whose name is like @FälligBezeichnung (@FällTyp 1: service only, 2: invoice only);
+-- with the other filters one row per installation (@Typ 4 and @AusstattungsNr > 0: of that macro).
+-- Each row carries the customer above the installation in KD_Baum (address > installation > due dates),
+-- limited by the address filter: Von/Bis pairs where '%' leaves the bound open, @Ort and @Bemerkung
+-- as LIKE patterns, @Markiert for marked addresses only.
+CREATE PROCEDURE [dbo].[KD_Arbeitsaufträge_StapelErzeugen] @RechnerID nvarchar(50), @StapelVerwendung int = 0, @Typ int = 1, @FällTyp int = 0, @Anhängen bit = 0,
+    @FilterID int = -1, @RegieFeldTyp int = 1, @FälligDatumVon datetime = NULL, @FälligDatumBis datetime = NULL, @FälligBezeichnung nvarchar(255) = N'%',
+    @AusstattungsNr int = -1, @SuchnameVon nvarchar(255) = N'%', @SuchnameBis nvarchar(255) = N'%', @Name1Von nvarchar(255) = N'%', @Name1Bis nvarchar(255) = N'%',
+    @NummerVon int = 0, @NummerBis int = 2147483647, @StrasseVon nvarchar(255) = N'%', @StrasseBis nvarchar(255) = N'%', @PLZVon nvarchar(255) = N'%',
+    @PLZBis nvarchar(255) = N'%', @Ort nvarchar(255) = N'%', @SelektionAktiv bit = 0, @SelektionSQLKrit nvarchar(max) = N'', @Bemerkung nvarchar(255) = N'%',
+    @Markiert bit = 0, @AusstattungsZeile int = -1, @AusstattungsSpalte int = -1, @AusstattungsVergleichOption int = -1,
+    @AusstattungVergleichMit nvarchar(255) = N'%', @AusstattungVon nvarchar(255) = N'%', @AusstattungBis nvarchar(255) = N'%',
+    @VertragAbschlussVon datetime = NULL, @VertragAbschlussBis datetime = NULL, @VertragEndeVon datetime = NULL, @VertragEndeBis datetime = NULL,
+    @VertragBezeichnung nvarchar(255) = N'%', @UmsatzNettoVon float = 0, @UmsatzNettoBis float = 0, @UmsatzDatumVon datetime = NULL,
+    @UmsatzDatumBis datetime = NULL, @UmsatzInclFremd bit = 0, @SQLFelder nvarchar(max) = N'', @SQLFelderSelect nvarchar(max) = N'',
+    @SQLInteressen nvarchar(max) = N'', @SQLSortierung nvarchar(max) = N'', @ErweitertUnterGruppe int = -1, @ErweitertFilterTyp int = 0,
+    @ErweitertFilterAktiv bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF @Anhängen = 0 DELETE FROM KD_Temp_AdressenArbeitsaufträge WHERE RechnerID = @RechnerID
+    IF @FälligDatumVon IS NULL SET @FälligDatumVon = '19000101'
+    IF @FälligDatumBis IS NULL SET @FälligDatumBis = '29991231'
+    CREATE TABLE #KDAnlagen (BaumID int, AdrNummer int)
+    WITH Unter (BaumID, AdrNummer, Typ) AS (
+        SELECT BaumID, ObjektID, Typ FROM KD_Baum WHERE Typ = 1
+        UNION ALL
+        SELECT b.BaumID, u.AdrNummer, b.Typ FROM KD_Baum b INNER JOIN Unter u ON b.ParentID = u.BaumID WHERE b.Typ <> 1)
+    INSERT INTO #KDAnlagen (BaumID, AdrNummer) SELECT u.BaumID, u.AdrNummer FROM Unter u
+        INNER JOIN Adressen a ON a.Gruppe = 1 AND a.Nummer = u.AdrNummer
+        WHERE u.Typ = 2 AND a.Nummer >= @NummerVon AND a.Nummer <= @NummerBis
+        AND (@SuchnameVon = N'%' OR a.SuchName >= @SuchnameVon) AND (@SuchnameBis = N'%' OR a.SuchName <= @SuchnameBis)
+        AND (@Name1Von = N'%' OR a.Name1 >= @Name1Von) AND (@Name1Bis = N'%' OR a.Name1 <= @Name1Bis)
+        AND (@StrasseVon = N'%' OR a.[Straße] >= @StrasseVon) AND (@StrasseBis = N'%' OR a.[Straße] <= @StrasseBis)
+        AND (@PLZVon = N'%' OR a.PLZ >= @PLZVon) AND (@PLZBis = N'%' OR a.PLZ <= @PLZBis)
+        AND ISNULL(a.Ort, N'') LIKE @Ort AND (@Bemerkung = N'%' OR CAST(a.Bemerkung AS nvarchar(max)) LIKE @Bemerkung)
+        AND (@Markiert = 0 OR a.Markiert = 1)
+    IF @Typ IN (1, 3)
+        INSERT INTO KD_Temp_AdressenArbeitsaufträge (RechnerID, Selektiert, [Übergeben], AdrGruppe, AdrNummer, AusstattungsNummer, BaumID, MakroID,
+            AusstattungsBezeichnung, [FällID], VertragsID, [Fälligkeit], [Fälligkeit hochzählen], FälligkeitsBezeichnung, Wartung, Rechnung, Intervall)
+        SELECT @RechnerID, 1, 0, 1, k.AdrNummer, an.AnlageID, k.BaumID, an.MakroID, an.Bezeichnung, f.FälligkeitsID, f.VertragsID, f.[Fälligkeit], 1,
+            f.Bezeichnung, f.Wartung, f.Rechnung, f.Intervall
+        FROM #KDAnlagen k INNER JOIN KD_Baum ab ON ab.BaumID = k.BaumID INNER JOIN KD_Anlagen an ON an.AnlageID = ab.ObjektID
+            INNER JOIN KD_Baum fb ON fb.ParentID = k.BaumID AND fb.Typ = 4 INNER JOIN KD_Fälligkeiten f ON f.BaumID = fb.BaumID
+        WHERE f.[Fälligkeit] >= @FälligDatumVon AND f.[Fälligkeit] <= @FälligDatumBis AND ISNULL(f.Bezeichnung, N'') LIKE @FälligBezeichnung
+            AND (@FällTyp = 0 OR (@FällTyp = 1 AND f.Wartung = 1) OR (@FällTyp = 2 AND f.Rechnung = 1))
+        ORDER BY f.[Fälligkeit], k.AdrNummer
+    ELSE
+        INSERT INTO KD_Temp_AdressenArbeitsaufträge (RechnerID, Selektiert, [Übergeben], AdrGruppe, AdrNummer, AusstattungsNummer, BaumID, MakroID,
+            AusstattungsBezeichnung)
+        SELECT @RechnerID, 1, 0, 1, k.AdrNummer, an.AnlageID, k.BaumID, an.MakroID, an.Bezeichnung
+        FROM #KDAnlagen k INNER JOIN KD_Baum ab ON ab.BaumID = k.BaumID INNER JOIN KD_Anlagen an ON an.AnlageID = ab.ObjektID
+        ORDER BY k.AdrNummer
+    UPDATE KD_Temp_AdressenArbeitsaufträge SET Suchname = a.SuchName, UnterGruppe = a.UnterGruppe, Anrede = a.Anrede, Name1 = a.Name1,
+        Name2 = a.Name2, Name3 = a.Name3, [Straße] = a.[Straße], Land = a.Land, PLZ = a.PLZ, Ort = a.Ort, Telefon = a.Telefon, Fax = a.Fax,
+        eMail = a.eMail, Website = a.Website, Briefanrede = a.Briefanrede, [zuHänden] = a.[zuHänden], BankName = a.BankName, IBAN = a.IBAN,
+        BIC = a.BIC, BLZ = a.BLZ, BankKontoNummer = a.BankKontoNummer, KontoInhaber = a.KontoInhaber
+    FROM KD_Temp_AdressenArbeitsaufträge t INNER JOIN Adressen a ON a.Gruppe = t.AdrGruppe AND a.Nummer = t.AdrNummer
+    WHERE t.RechnerID = @RechnerID
+    DROP TABLE #KDAnlagen
+END
+GO
+GO
+-- 104 creditors (Quatero.Kreditoren): credit notes booked against invoices, this computer's
+-- payment and list selections, and the procedures of the open-item list, the invoice view and
+-- the payment run. Invoice bookings are stored negative, payments, discounts and credit notes
+-- positive; an invoice's open amount is the negated sum of its bookings with OPBerechnung.
+IF OBJECT_ID(N'dbo.KrediVerw_VerbuchteGutschriften') IS NULL
+CREATE TABLE [dbo].[KrediVerw_VerbuchteGutschriften] (
+    [ID] INT IDENTITY(1,1) NOT NULL, [RechNr] NVARCHAR(255) NOT NULL, [GsNr] NVARCHAR(255) NOT NULL,
+    [LiefNr] INT NOT NULL, [Betrag] DECIMAL(18, 2) NOT NULL, [Datum] DATETIME NULL,
+    CONSTRAINT [PK_KrediVerw_VerbuchteGutschriften] PRIMARY KEY ([ID]))
+GO
+IF OBJECT_ID(N'dbo.KrediVerw_TempAuswahl') IS NULL
+CREATE TABLE [dbo].[KrediVerw_TempAuswahl] (
+    [ID] INT IDENTITY(1,1) NOT NULL, [RechnerId] NVARCHAR(100) NOT NULL, [Auswahl] BIT NOT NULL DEFAULT (0),
+    [RechNr] NVARCHAR(255) NOT NULL, [LiefNr] INT NOT NULL, [LiefName] NVARCHAR(255) NULL, [BelegNr] NVARCHAR(255) NULL,
+    [RechDatum] DATETIME NULL, [ValutaDatum] DATETIME NULL, [FälligAm] DATETIME NULL, [SkontoBis] DATETIME NULL,
+    [RechBetrag] DECIMAL(18, 2) NULL, [OPBetrag] DECIMAL(18, 2) NULL, [OffeneGutschrift] DECIMAL(18, 2) NULL,
+    [Zahlbetrag] DECIMAL(18, 2) NULL, [Skonto] DECIMAL(18, 2) NULL, [Minderung] DECIMAL(18, 2) NULL,
+    [DrkWährung] NVARCHAR(10) NULL, [Bankeinzug] BIT NULL, [ZahlungGesperrt] BIT NULL, [Konto] NVARCHAR(50) NULL,
+    CONSTRAINT [PK_KrediVerw_TempAuswahl] PRIMARY KEY ([ID]))
+GO
+IF OBJECT_ID(N'dbo.KrediVerw_TempRechnungAuswahl') IS NULL
+CREATE TABLE [dbo].[KrediVerw_TempRechnungAuswahl] (
+    [ID] INT IDENTITY(1,1) NOT NULL, [RechnerId] NVARCHAR(100) NOT NULL, [Auswahl] BIT NOT NULL DEFAULT (1),
+    [RechNr] NVARCHAR(255) NOT NULL, [LiefNr] INT NOT NULL, [LiefName] NVARCHAR(255) NULL, [BelegNr] NVARCHAR(255) NULL,
+    [RechDatum] DATETIME NULL, [ValutaDatum] DATETIME NULL, [ZahlDatum] DATETIME NULL, [RechBetrag] DECIMAL(18, 2) NULL,
+    [Zahlung] DECIMAL(18, 2) NULL, [Skonto] DECIMAL(18, 2) NULL, [Minderung] DECIMAL(18, 2) NULL, [OPBetrag] DECIMAL(18, 2) NULL,
+    [UST] DECIMAL(5, 2) NULL, [Konto] NVARCHAR(50) NULL, [GegenKonto] NVARCHAR(50) NULL, [Kostenstelle] NVARCHAR(50) NULL,
+    [Kommission] NVARCHAR(255) NULL, [Sachbearbeiter] NVARCHAR(255) NULL, [KontoEvrovan] NVARCHAR(50) NULL,
+    [Gruppierung] NVARCHAR(255) NULL,
+    CONSTRAINT [PK_KrediVerw_TempRechnungAuswahl] PRIMARY KEY ([ID]))
+GO
+IF OBJECT_ID(N'dbo.KrediVerw_TempGsAuswahl') IS NULL
+CREATE TABLE [dbo].[KrediVerw_TempGsAuswahl] (
+    [ID] INT IDENTITY(1,1) NOT NULL, [RechnerId] NVARCHAR(100) NOT NULL, [Auswahl] BIT NOT NULL DEFAULT (0),
+    [VerbuchBetrag] DECIMAL(18, 2) NULL, [VerbuchRechNr] NVARCHAR(255) NULL, [GsNr] NVARCHAR(255) NULL, [GsBetrag] DECIMAL(18, 2) NULL,
+    [LiefNr] INT NULL, [LiefName] NVARCHAR(255) NULL, [VorgNr] NVARCHAR(50) NULL, [Datum] DATETIME NULL, [Beschreibung] NVARCHAR(255) NULL,
+    CONSTRAINT [PK_KrediVerw_TempGsAuswahl] PRIMARY KEY ([ID]))
+GO
+-- Krediuebersicht's list: one row per invoice; Art 1 open, 2 paid, 3 overpaid, else all. "##" leaves a
+-- text out; the search word matches the supplier's name or number.
+CREATE PROCEDURE [dbo].[GetKreditoren_OPListe] @Art int, @Grp int, @LiefName nvarchar(255), @LiefNr nvarchar(50), @RechNr nvarchar(255),
+    @BelegNr nvarchar(255), @Kommission nvarchar(255), @RechDatumVon datetime, @RechDatumBis datetime, @OPBetragVon float, @OPBetragBis float
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT * FROM (
+        SELECT r.ID AS ZuordNr, r.RechNr, r.LiefNr,
+            (SELECT MIN(a.Name1) FROM Adressen a WHERE a.Nummer = r.LiefNr AND a.Gruppe = 3) AS LiefName,
+            r.BelegNr, r.RechDatum, r.Kommission,
+            -(SELECT ISNULL(SUM(b.Betrag), 0) FROM KrediVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.LiefNr = r.LiefNr
+               AND b.KontoEvrovan IN ('Eingangsrechnung', 'KPL', 'VER', 'Gutschrift')) AS RechBetrag,
+            -(SELECT ISNULL(SUM(b.Betrag), 0) FROM KrediVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.LiefNr = r.LiefNr AND b.OPBerechnung = 1) AS OPBetrag
+        FROM KrediVerw_Rechnungen r) l
+    WHERE (@RechNr = '##' OR l.RechNr = @RechNr)
+      AND (@BelegNr = '##' OR l.BelegNr = @BelegNr)
+      AND (@Kommission = '##' OR l.Kommission LIKE @Kommission)
+      AND ((@LiefName = '##' AND @LiefNr = '##') OR l.LiefName LIKE @LiefName OR CAST(l.LiefNr AS nvarchar(50)) = @LiefNr)
+      AND l.RechDatum BETWEEN @RechDatumVon AND @RechDatumBis
+      AND l.OPBetrag BETWEEN @OPBetragVon AND @OPBetragBis
+      AND (@Art NOT IN (1, 2, 3) OR (@Art = 1 AND l.OPBetrag > 0) OR (@Art = 2 AND l.OPBetrag = 0) OR (@Art = 3 AND l.OPBetrag < 0))
+    ORDER BY l.RechDatum, l.RechNr
+END
+GO
+-- The totals of one invoice by booking kind (Krediuebersicht.SetSummen), all as positive amounts.
+CREATE PROCEDURE [dbo].[GetKreditoren_Uebersicht] @Grp int, @Nr nvarchar(255), @LiefNr int
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT -SUM(CASE WHEN KontoEvrovan IN ('Eingangsrechnung', 'KPL', 'VER') THEN Betrag ELSE 0 END) AS RechBetrag_SR,
+        SUM(CASE WHEN KontoEvrovan = 'Gutschrift' THEN Betrag ELSE 0 END) AS Gutschrift,
+        SUM(CASE WHEN KontoEvrovan = 'Zahlungsausgang' THEN Betrag ELSE 0 END) AS Zahlung,
+        SUM(CASE WHEN KontoEvrovan IN ('Skonto', 'ZahlungsSkonto') THEN Betrag ELSE 0 END) AS Skonto,
+        SUM(CASE WHEN KontoEvrovan IN ('Minderung', 'ZahlungsMinderung') THEN Betrag ELSE 0 END) AS Minderung,
+        SUM(CASE WHEN KontoEvrovan IN ('VerbuchteGutschrift', 'GSV') THEN Betrag ELSE 0 END) AS VerbuchteGutschrift,
+        -SUM(CASE WHEN KontoEvrovan IN ('Gutschriftverbuchung', 'GSS') THEN Betrag ELSE 0 END) AS Gutschriftverbuchung
+    FROM KrediVerw_Buchungen WHERE RechNr = @Nr AND LiefNr = @LiefNr
+END
+GO
+-- The bookings of one invoice (Krediuebersicht.SetBuchungen): the amount without sign, S for a
+-- negative booking, H for a positive one.
+CREATE PROCEDURE [dbo].[GetKreditoren_Buchungen] @Grp int, @Nr nvarchar(255), @LiefNr int
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT ID, RechNr, LiefNr, VorgNr, Datum, ABS(Betrag) AS Betrag, CASE WHEN Betrag < 0 THEN 'S' ELSE 'H' END AS [S/H],
+        KontoEvrovan AS [Konto Intern], KontoFiBu AS [FiBu Konto], KST, Bemerkung, FiBuGebucht
+    FROM KrediVerw_Buchungen WHERE RechNr = @Nr AND LiefNr = @LiefNr ORDER BY Datum, ID
+END
+GO
+-- The payment list of one computer (KrediVerwZahlungsausgang): open invoices in the filter, the
+-- discount proposed while the discount date is not past.
+CREATE PROCEDURE [dbo].[GetKreditoren_ZahlungGefiltert] @VonLiefNr int, @BisLiefNr int, @VonLiefName nvarchar(255), @BisLiefName nvarchar(255),
+    @VonRechNr nvarchar(255), @BisRechNr nvarchar(255), @VonBelegNr nvarchar(255), @BisBelegNr nvarchar(255), @Sachbearbeiter nvarchar(255),
+    @VonRechDatum datetime, @BisRechDatum datetime, @VonValutaDatum datetime, @BisValutaDatum datetime, @VonZahlDatum datetime, @BisZahlDatum datetime,
+    @VonKonto nvarchar(50), @BisKonto nvarchar(50), @VonGegenKonto nvarchar(50), @BisGegenKonto nvarchar(50), @VonKST nvarchar(50), @BisKST nvarchar(50),
+    @VonKommission nvarchar(255), @BisKommission nvarchar(255), @VonUST float, @BisUST float, @Bankeinzug int, @RechnerId nvarchar(100),
+    @ZahlDatum datetime, @ZahlungGesperrt int
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM KrediVerw_TempAuswahl WHERE RechnerId = @RechnerId
+    INSERT INTO KrediVerw_TempAuswahl (RechnerId, Auswahl, RechNr, LiefNr, LiefName, BelegNr, RechDatum, ValutaDatum, FälligAm, SkontoBis,
+        RechBetrag, OPBetrag, OffeneGutschrift, Zahlbetrag, Skonto, Minderung, DrkWährung, Bankeinzug, ZahlungGesperrt, Konto)
+    SELECT @RechnerId, 0, l.RechNr, l.LiefNr, l.LiefName, l.BelegNr, l.RechDatum, l.ValutaDatum, DATEADD(day, l.ZahlZiel, l.ValutaDatum),
+        DATEADD(day, l.SkontoZiel, l.ValutaDatum), l.RechBetrag, l.OPBetrag, 0,
+        l.OPBetrag - CASE WHEN DATEADD(day, l.SkontoZiel, l.ValutaDatum) >= @ZahlDatum THEN ROUND(l.RechBetrag * ISNULL(l.SkontoSatz, 0) / 100, 2) ELSE 0 END,
+        CASE WHEN DATEADD(day, l.SkontoZiel, l.ValutaDatum) >= @ZahlDatum THEN ROUND(l.RechBetrag * ISNULL(l.SkontoSatz, 0) / 100, 2) ELSE 0 END,
+        0, l.Druckwährung, l.Bankeinzug, ISNULL(l.ZahlungGesperrt, 0), l.Konto
+    FROM (SELECT r.*, (SELECT MIN(a.Name1) FROM Adressen a WHERE a.Nummer = r.LiefNr AND a.Gruppe = 3) AS LiefName,
+            -(SELECT ISNULL(SUM(b.Betrag), 0) FROM KrediVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.LiefNr = r.LiefNr AND b.KontoEvrovan IN ('Eingangsrechnung', 'KPL', 'VER')) AS RechBetrag,
+            -(SELECT ISNULL(SUM(b.Betrag), 0) FROM KrediVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.LiefNr = r.LiefNr AND b.OPBerechnung = 1 AND ISNULL(b.Tag, '') <> 'SkontoVorschlag') AS OPBetrag
+          FROM KrediVerw_Rechnungen r) l
+    WHERE l.OPBetrag <> 0 AND l.LiefNr BETWEEN @VonLiefNr AND @BisLiefNr
+      AND (@VonRechNr = '%' OR l.RechNr >= @VonRechNr) AND (@BisRechNr = '%' OR l.RechNr <= @BisRechNr)
+      AND (@VonBelegNr = '%' OR l.BelegNr >= @VonBelegNr) AND (@BisBelegNr = '%' OR l.BelegNr <= @BisBelegNr)
+      AND (@VonLiefName = '%' OR l.LiefName >= @VonLiefName) AND (@BisLiefName = '%' OR l.LiefName <= @BisLiefName)
+      AND (@VonKonto = '%' OR l.Konto >= @VonKonto) AND (@BisKonto = '%' OR l.Konto <= @BisKonto)
+      AND (@VonKST = '%' OR l.Kostenstelle >= @VonKST) AND (@BisKST = '%' OR l.Kostenstelle <= @BisKST)
+      AND (@VonKommission = '%' OR l.Kommission >= @VonKommission) AND (@BisKommission = '%' OR l.Kommission <= @BisKommission)
+      AND (ISNULL(@Sachbearbeiter, '%') = '%' OR l.Sachbearbeiter = @Sachbearbeiter)
+      AND l.RechDatum BETWEEN @VonRechDatum AND @BisRechDatum AND l.ValutaDatum BETWEEN @VonValutaDatum AND @BisValutaDatum
+      AND l.UST BETWEEN @VonUST AND @BisUST
+      AND (@Bankeinzug = 0 OR (@Bankeinzug = 1 AND l.Bankeinzug = 1) OR (@Bankeinzug = 2 AND l.Bankeinzug = 0))
+      AND (@ZahlungGesperrt = -1 OR ISNULL(l.ZahlungGesperrt, 0) = @ZahlungGesperrt)
+    ORDER BY l.LiefNr, l.RechNr
+END
+GO
+-- Books the selected rows of the payment list: payment, discount and reduction against their
+-- counter accounts, on the payment date.
+CREATE PROCEDURE [dbo].[Kreditoren_ZahlungsausgangBuchen] @ZahlDatum datetime, @ZahlGegenKonto nvarchar(50), @SkontoGegenKonto nvarchar(50),
+    @MinderungGegenKonto nvarchar(50), @RechnerId nvarchar(100), @ZahlTyp int, @Konto nvarchar(255)
+AS
+BEGIN
+    SET NOCOUNT ON
+    INSERT INTO KrediVerw_Buchungen (RechNr, LiefNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+    SELECT RechNr, LiefNr, 'NO_Vorg', @ZahlDatum, Zahlbetrag, @ZahlGegenKonto, 'Zahlungsausgang', @Konto, 1, 0
+    FROM KrediVerw_TempAuswahl WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(Zahlbetrag, 0) <> 0
+    INSERT INTO KrediVerw_Buchungen (RechNr, LiefNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+    SELECT RechNr, LiefNr, 'NO_Vorg', @ZahlDatum, Skonto, @SkontoGegenKonto, 'Skonto', @Konto, 1, 0
+    FROM KrediVerw_TempAuswahl WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(Skonto, 0) <> 0
+    INSERT INTO KrediVerw_Buchungen (RechNr, LiefNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+    SELECT RechNr, LiefNr, 'NO_Vorg', @ZahlDatum, Minderung, @MinderungGegenKonto, 'Minderung', @Konto, 1, 0
+    FROM KrediVerw_TempAuswahl WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(Minderung, 0) <> 0
+    DELETE FROM KrediVerw_Buchungen WHERE Tag = 'SkontoVorschlag'
+      AND EXISTS (SELECT ID FROM KrediVerw_TempAuswahl t WHERE t.RechnerId = @RechnerId AND t.Auswahl = 1 AND t.RechNr = KrediVerw_Buchungen.RechNr AND t.LiefNr = KrediVerw_Buchungen.LiefNr)
+    DELETE FROM KrediVerw_TempAuswahl WHERE RechnerId = @RechnerId AND Auswahl = 1
+END
+GO
+
+-- 071 addresses: the notes of an address (AdrNotiz, AdrDetailsNotizen, the follow-up list), its
+-- calculation groups (AdrDetailsKalkulation), both counted by the address tree (AdresseBaum), and
+-- the import profiles of AdrImport with their fixed column positions.
+IF OBJECT_ID(N'dbo.AdressenLogbuch') IS NULL
+CREATE TABLE AdressenLogbuch (
+    [LogID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [AdrGruppe] tinyint NOT NULL, [AdrNummer] int NOT NULL,
+    [Datum] datetime NULL, [Bearbeiter] nvarchar(50) NULL, [Erfasser] nvarchar(50) NULL, [Bemerkung] nvarchar(max) NULL,
+    [Wiedervorlage] bit NULL, [WiedervorlageDatum] datetime NULL)
+GO
+IF OBJECT_ID(N'dbo.AdressenKalkulationsGruppen') IS NULL
+CREATE TABLE AdressenKalkulationsGruppen (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [AdrGruppe] tinyint NOT NULL, [AdrNummer] int NOT NULL,
+    [KalkulationsGruppeID] int NULL, [Faktor] float NULL)
+GO
+IF OBJECT_ID(N'dbo.AdrImportProfile') IS NULL
+CREATE TABLE AdrImportProfile (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Profilname] nvarchar(100) NULL, [Trennzeichen] nvarchar(10) NULL,
+    [Umschlusszeichen] nvarchar(10) NULL, [ErsteZeileTitel] bit NULL, [SpaltenVonBisStelle] bit NULL,
+    [Feld_NummerDefinition] nvarchar(255) NULL, [Feld_SuchnameDefinition] nvarchar(255) NULL, [Feld_AnredeDefinition] nvarchar(255) NULL,
+    [Feld_Name1Definition] nvarchar(255) NULL, [Feld_Name2Definition] nvarchar(255) NULL, [Feld_Name3Definition] nvarchar(255) NULL,
+    [Feld_StraßeDefinition] nvarchar(255) NULL, [Feld_LandDefinition] nvarchar(255) NULL, [Feld_PLZDefinition] nvarchar(255) NULL,
+    [Feld_OrtDefinition] nvarchar(255) NULL, [Feld_TelefonDefinition] nvarchar(255) NULL, [Feld_FaxDefinition] nvarchar(255) NULL,
+    [Feld_MobilDefinition] nvarchar(255) NULL, [Feld_EMailDefinition] nvarchar(255) NULL, [Feld_WebsiteDefinition] nvarchar(255) NULL,
+    [Feld_InterneBemerkungDefinition] nvarchar(255) NULL, [Feld_ExterneBemerkungDefinition] nvarchar(255) NULL, [Feld_Untergruppe] int NULL)
+GO
+IF OBJECT_ID(N'dbo.AdrImportProfilStellen') IS NULL
+CREATE TABLE AdrImportProfilStellen (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProfilID] int NOT NULL, [FeldNummer] int NOT NULL, [VonStelle] int NULL, [BisStelle] int NULL)
+GO
+-- 071 the open-issues list of the support (AdrBugListe): one row per issue, with the customer
+-- it concerns and who takes care of it.
+IF OBJECT_ID(N'dbo.AdrBugListe') IS NULL
+CREATE TABLE AdrBugListe (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Erfasser] nvarchar(50) NULL, [Datum] datetime NULL, [Telefon] nvarchar(80) NULL,
+    [Kunde] nvarchar(255) NULL, [KundenNr] int NULL, [Bemerkung] nvarchar(max) NULL, [Zustaendiger] nvarchar(50) NULL, [Erledigt] bit NULL)
+GO
+-- 102 orders of goods: heads (BestellKopf), their lines (BestellElemente) and the selection the
+-- lines are taken from (BestellElementeAuswahl, one set per ProgID); columns from the typed DataSets.
+IF OBJECT_ID(N'dbo.BestellKopf') IS NULL
+CREATE TABLE BestellKopf (
+    [ID] int IDENTITY(1,1) NOT NULL, [Nummer] nvarchar(255) NOT NULL, [Bezeichnung] nvarchar(255) NULL, [HKZ] nvarchar(255) NULL,
+    [Gruppe] tinyint NULL, [KundenNummer] int NULL, [Anrede] nvarchar(255) NULL, [Name1] nvarchar(255) NULL,
+    [Name2] nvarchar(255) NULL, [Name3] nvarchar(255) NULL, [Strasse] nvarchar(255) NULL,
+    [PLZ] nvarchar(255) NULL, [Ort] nvarchar(255) NULL, [VorNummer] nvarchar(255) NULL,
+    [VorText] nvarchar(max) NULL, [SchlussNummer] nvarchar(255) NULL, [SchlussText] nvarchar(max) NULL,
+    [ZahlNummer] nvarchar(255) NULL, [ZahlBedingung] nvarchar(max) NULL, [ErfassungsDatum] datetime NULL,
+    [LieferDatum] datetime NULL, [BestellDatum] datetime NULL, [BS_Gedruckt] bit NOT NULL DEFAULT 0,
+    [Ware_Eingegangen] bit NOT NULL DEFAULT 0, [Lieferung_Ueberfaellig] bit NOT NULL DEFAULT 0,
+    [Rabatt] float NULL, [Skonto] float NULL, [Beschreibung] nvarchar(max) NULL, [Art] int NULL,
+    [SkontoZiel] smallint NULL, [ZahlungZiel] smallint NULL, [Abgeschlossen] bit NOT NULL DEFAULT 0,
+    [Kopieren] bit NOT NULL DEFAULT 0, [Preisgruppe] nvarchar(255) NULL, [Land] nvarchar(255) NULL,
+    [BestellBetrag] float NULL, [SuchName] nvarchar(255) NULL, [EuroBestellung] bit NULL,
+    [HausWährung] smallint NULL, [DruckWährung] smallint NULL, [B_KundenNummer] int NULL, [B_Gruppe] int NULL,
+    [B_Anrede] nvarchar(255) NULL, [B_Name1] nvarchar(255) NULL, [B_Name2] nvarchar(255) NULL,
+    [B_Name3] nvarchar(255) NULL, [B_Strasse] nvarchar(255) NULL, [B_PLZ] nvarchar(255) NULL,
+    [B_Ort] nvarchar(255) NULL, [L_KundenNummer] int NULL, [L_Anrede] nvarchar(255) NULL,
+    [L_Name1] nvarchar(255) NULL, [L_Name2] nvarchar(255) NULL, [L_Name3] nvarchar(255) NULL,
+    [L_Strasse] nvarchar(255) NULL, [L_PLZ] nvarchar(255) NULL, [L_Ort] nvarchar(255) NULL,
+    [L_Land] nvarchar(255) NULL, [Konto] nvarchar(255) NULL, [GegenKonto] nvarchar(255) NULL,
+    [BestellStatus] smallint NULL, [BestellInfo] nvarchar(255) NULL, [NurEinHKZ] smallint NULL,
+    [L_Gruppe] tinyint NULL, [Gewerk] nvarchar(255) NULL, [GesamtRabatt] bit NOT NULL DEFAULT 0,
+    [Sachbearbeiter] nvarchar(255) NULL, [Fax] nvarchar(255) NULL, [KommissionsNr] nvarchar(255) NULL,
+    [Zusammengefasst] bit NOT NULL DEFAULT 0, [Überwachungsdatum] datetime NULL,
+    [ÜberwachungsText] nvarchar(max) NULL, [PosAusTabelle] nvarchar(255) NULL,
+    [BestellInfoLS] nvarchar(255) NULL, [MWSTDruck] smallint NULL,
+    [Vor_VorDruckPositionieren] bit NOT NULL DEFAULT 0, [Vor_Druckvorlage] int NULL,
+    [Reklamation_GedrucktAm] datetime NULL, [Preisanfrage_GedrucktAm] datetime NULL,
+    [Bestellung_GedrucktAm] datetime NULL, [Preisanfrage_Gedruckt] bit NOT NULL DEFAULT 0,
+    [Reklamation_Gedruckt] bit NOT NULL DEFAULT 0, [Bestellung_Gedruckt] bit NOT NULL DEFAULT 0,
+    [AbrufAuftrag] bit NOT NULL DEFAULT 0, PRIMARY KEY ([Nummer]))
+GO
+IF OBJECT_ID(N'dbo.BestellElemente') IS NULL
+CREATE TABLE BestellElemente (
+    [ID] int IDENTITY(1,1) NOT NULL, [KopfNummer] nvarchar(255) NOT NULL, [LaufendeNummer] int NOT NULL, [MatchCode] nvarchar(255) NULL,
+    [ArtikelNummer] nvarchar(255) NULL, [HKZ] nvarchar(255) NULL, [Bezeichnung] nvarchar(255) NULL,
+    [BestellNummer] nvarchar(255) NULL, [Text1] nvarchar(255) NULL, [Text2] nvarchar(255) NULL,
+    [Text3] nvarchar(255) NULL, [Langtext] nvarchar(max) NULL, [Ek] float NULL, [Vk1] float NULL,
+    [Vk2] float NULL, [Multi] float NULL, [Rabatt] float NULL, [Stueck] float NULL, [LohnMinuten] float NULL,
+    [Kennziffer] nvarchar(255) NULL, [VonPos] int NULL, [BisPos] int NULL, [Paket] nvarchar(255) NULL,
+    [Kopieren] bit NOT NULL DEFAULT 0, [Gedruckt] bit NOT NULL DEFAULT 0, [Verarbeitet] bit NOT NULL DEFAULT 0,
+    [Mwst] nvarchar(255) NULL, [Ware_Gekommen] bit NOT NULL DEFAULT 0, [MengenEinheit] nvarchar(255) NULL,
+    [LieferMenge] float NULL, [LieferDatum] float NULL, [PreisPer] smallint NULL, [Stueck_Bestellt] float NULL,
+    [Bestellen] bit NOT NULL DEFAULT 0, [ArtikelIdent] int NULL, [Geliefert] bit NULL,
+    [AlternativeArtikelNr] nvarchar(255) NULL, [Bestellt] bit NOT NULL DEFAULT 0,
+    [PosAusProjekt] nvarchar(255) NULL, [PositionsNummer] nvarchar(255) NULL, [Rabatt_2] float NULL,
+    [Rabatt_3] float NULL, [Artikel_Ek] float NULL, [Langtext_Drucken] bit NOT NULL DEFAULT 0,
+    [TeuerungsZuschlag] float NULL, [LagerMenge] float NULL, [LagerGebucht] bit NOT NULL DEFAULT 0,
+    [Reklamiert] bit NOT NULL DEFAULT 0, [GH_Lieferdatum] datetime NULL, [GH_AuftragNummer] nvarchar(255) NULL,
+    [GH_LieferungEintragen] bit NOT NULL DEFAULT 0, [UPosLfdZaehler] int NULL, [MWSTSatz] float NULL,
+    PRIMARY KEY ([ID]))
+GO
+IF OBJECT_ID(N'dbo.BestellElementeAuswahl') IS NULL
+CREATE TABLE BestellElementeAuswahl (
+    [ProgID] nvarchar(255) NOT NULL, [Sort] nvarchar(255) NOT NULL, [MatchCode] nvarchar(255) NULL,
+    [ArtikelNummer] nvarchar(255) NULL, [HKZ] nvarchar(255) NULL, [Bezeichnung] nvarchar(255) NULL,
+    [BestellNummer] nvarchar(255) NULL, [Text1] nvarchar(255) NULL, [Text2] nvarchar(255) NULL,
+    [Text3] nvarchar(255) NULL, [Langtext] nvarchar(max) NULL, [Ek] float NULL, [Vk1] float NULL,
+    [Vk2] float NULL, [Multi] float NULL, [Rabatt] float NULL, [Stueck] float NULL, [LohnMinuten] float NULL,
+    [Kennziffer] nvarchar(255) NULL, [VonPos] int NULL, [BisPos] int NULL, [Paket] nvarchar(255) NULL,
+    [Kopieren] bit NOT NULL DEFAULT 0, [Gedruckt] bit NOT NULL DEFAULT 0, [Verarbeitet] bit NOT NULL DEFAULT 0,
+    [Mwst] nvarchar(255) NULL, [Ware_Gekommen] bit NOT NULL DEFAULT 0, [MengenEinheit] nvarchar(255) NULL,
+    [LieferMenge] float NULL, [LieferDatum] float NULL, [PreisPer] smallint NULL, [Stueck_Bestellt] float NULL,
+    [Bestellen] bit NOT NULL DEFAULT 0, [ArtikelIdent] int NULL, [Geliefert] bit NULL,
+    [AlternativeArtikelNr] nvarchar(255) NULL, [Bestellt] bit NOT NULL DEFAULT 0,
+    [PosAusProjekt] nvarchar(255) NULL, [PositionsNummer] nvarchar(255) NULL, [OK] bit NOT NULL DEFAULT 0,
+    [LagerMenge] float NULL, [ProjektEKVerwenden] bit NOT NULL DEFAULT 0, [UPosLfdZaehler] int NULL,
+    PRIMARY KEY ([ProgID], [Sort]))
+GO
+-- 097 online orders: the status names of the order form, and the order list of one program
+-- instance (KT_ABA_Kopf_TEMP), which KT_ABA_TempKopfDaten_Erzeugen fills anew from the work
+-- orders (Art 5) of the last @In_AnzTage days, with the site address as Arbeit_*.
+IF OBJECT_ID(N'dbo.KT_ABA_Status') IS NULL
+CREATE TABLE KT_ABA_Status ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] nvarchar(255) NULL)
+GO
+IF OBJECT_ID(N'dbo.KT_ABA_Kopf_TEMP') IS NULL
+CREATE TABLE KT_ABA_Kopf_TEMP (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProgID] nvarchar(255) NULL, [Vorgang] nvarchar(10) NULL,
+    [Bezeichnung] nvarchar(max) NULL, [Termin] nvarchar(255) NULL, [Zeit] nvarchar(255) NULL, [LfdNr_Termin] nvarchar(255) NULL,
+    [Monteur] nvarchar(255) NULL, [AngestelltenNr] int NULL, [GeräteNummer] int NULL, [ABA_Status] nvarchar(255) NULL,
+    [Suchname] nvarchar(255) NULL, [Arbeit_Name] nvarchar(255) NULL, [Arbeit_Straße] nvarchar(255) NULL,
+    [Arbeit_Ort] nvarchar(255) NULL, [Arbeit_Telefon] nvarchar(255) NULL, [Arbeit_Handy] nvarchar(255) NULL,
+    [Kostenstelle] nvarchar(255) NULL, [ZurVerrechnungFreigegeben] bit NOT NULL DEFAULT 0,
+    [VomMonteurFreigegeben] bit NOT NULL DEFAULT 0, [Markiert] bit NOT NULL DEFAULT 0)
+GO
+CREATE PROCEDURE [dbo].[KT_ABA_TempKopfDaten_Erzeugen] @IN_ProgID nvarchar(255), @IN_AllesMarkieren bit, @In_AnzTage int, @IN_EvrovanCloud bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM KT_ABA_Kopf_TEMP WHERE ProgID = @IN_ProgID
+    INSERT INTO KT_ABA_Kopf_TEMP (ProgID, Vorgang, Bezeichnung, Termin, Zeit, LfdNr_Termin, Monteur, ABA_Status, Suchname, Arbeit_Name,
+        Arbeit_Straße, Arbeit_Ort, Arbeit_Telefon, Arbeit_Handy, Kostenstelle, ZurVerrechnungFreigegeben, VomMonteurFreigegeben, Markiert)
+    SELECT @IN_ProgID, Nummer, Bezeichnung, Termin, Zeit, LfdNr_Termin, Monteur, ABA_Status, Suchname, B_Name1,
+        B_Strasse, B_Ort, B_Telefon, B_Handy, Kostenstelle_1, ISNULL(ZurVerrechnungFreigegeben, 0), ISNULL(VomMonteurFreigegeben, 0), @IN_AllesMarkieren
+    FROM KleinteilKopf WHERE Art = 5 AND ErfassungsDatum >= DATEADD(day, -@In_AnzTage, GETDATE())
+END
+GO
+
+-- 103 customer information: the articles of the KIS article search, one list per computer
+-- (KISConnect.KISArtikelSuchen/KISArtikelSuche_Auswählen); the chosen ones filter the tree.
+IF OBJECT_ID(N'dbo.KIS_ArtikelAuswahl') IS NULL
+CREATE TABLE KIS_ArtikelAuswahl (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [ComputerID] nvarchar(100) NOT NULL,
+    [HKZ] nvarchar(4) NULL, [BestellNr] nvarchar(30) NULL, [Text1] nvarchar(255) NULL, [Ausgewählt] bit NOT NULL DEFAULT 0)
+GO
+
+-- 006_QuateroKundendienst: the equipment macros (KDMakroKopf, KDMakroSpalte, KDVorgabeAnlagen: header,
+-- columns, default lines; each macro's equipment rows stand in its own table KD_AusstattungNNN) and the
+-- kinds of due dates (KD_Fälligkeitsarten, the batch's due-date filter).
+IF OBJECT_ID(N'dbo.KD_MakrosKopf') IS NULL
+CREATE TABLE KD_MakrosKopf ([MakroID] int NOT NULL PRIMARY KEY, [Bezeichnung] nvarchar(50) NULL, [Icon] nvarchar(255) NULL)
+GO
+IF OBJECT_ID(N'dbo.KD_MakrosSpalten') IS NULL
+CREATE TABLE KD_MakrosSpalten ([MakroID] int NOT NULL, [SpaltenNr] int NOT NULL, [Bezeichnung] nvarchar(50) NULL, [Breite] int NULL,
+    PRIMARY KEY ([MakroID], [SpaltenNr]))
+GO
+IF OBJECT_ID(N'dbo.KD_MakrosZeilen') IS NULL
+CREATE TABLE KD_MakrosZeilen ([MakroID] int NOT NULL, [ZeilenNr] smallint NOT NULL, [Bezeichnung] nvarchar(30) NULL, [Feld1] nvarchar(10) NULL,
+    PRIMARY KEY ([MakroID], [ZeilenNr]))
+GO
+IF OBJECT_ID(N'dbo.KD_FälligkeitenArten') IS NULL
+CREATE TABLE KD_FälligkeitenArten ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] nvarchar(255) NULL)
+GO

@@ -1087,6 +1087,7 @@ Fehler:
         Einzelposition = 469
         Gebührensatzposition = 470
         Kopfdaten = 471
+        Kostenpositionen = 472 ' cost lines that the order of goods (102) leaves out
         ''' <summary>
         ''' Choices of the project order's option lists (cls_Startdaten), stored as numbers: the
         ''' material/labour split (input bits 1, 2, 3; output bits 4, 8, 16), the debtor match (0 ask,

@@ -1,4 +1,4 @@
-Imports Quatero.Artikel.Daten.VorgabenVerwalten
+Imports Quatero.Bestellwesen.Daten.VorgabenVerwalten
 Imports Quatero.Basis.Forms.frmOfficeServerListe
 Imports Quatero.Basis.Datentypen.UtilString
 Imports Quatero.Basis.Datentypen.UtilDouble
@@ -152,7 +152,7 @@ Partial Public Class BestellungAnlegen
         objBestellElemente.KopfNummer = BestellVorgangsNummer
         objBestellElemente.Get_Bestellungen_Elemente()
         If objBestellElemente.Rows.Count > 0 Then
-            If EvrovanWpfMsgBox.Show(, ,
+            If EvrovanWpfMsgBox.Show(Nothing, Nothing,
                                   "Sollen die Positionsdaten der Bestellung überschrieben werden", "Positionen vorhanden",
                                   "Überschreiben", "Nicht überschreiben") = System.Windows.MessageBoxResult.Yes Then
                 objBestellElemente.LaufendeNummer = -1
@@ -209,7 +209,7 @@ Partial Public Class BestellungAnlegen
         Dim L_Nummer As Integer
         Dim L_Gruppe As Short
         If AnschriftArt = Vorgabewerte.eAnschriftArt.HändlerAnschrift Then
-            If NumLeer(Lieferant_Nummer) Then Exit Sub
+            If Basis.Datentypen.UtilDouble.NumLeer(Lieferant_Nummer) Then Exit Sub
             L_Nummer = Lieferant_Nummer
             L_Gruppe = Lieferant_Gruppe
             Dim AdrRow As New Quatero.Adressen.Allgemein.Adresse(L_Nummer, L_Gruppe)
@@ -249,15 +249,15 @@ Partial Public Class BestellungAnlegen
             ' Payment and discount terms start from the global defaults. Values set on the address
             ' win.
             row.ZahlungZiel = globalVorgaben().ZahlungZiel
-            If Not NumLeer(AdrRow.Zahlungsfrist) Then
+            If Not Basis.Datentypen.UtilDouble.NumLeer(AdrRow.Zahlungsfrist) Then
                 row.ZahlungZiel = AdrRow.Zahlungsfrist
             End If
             row.SkontoZiel = globalVorgaben().SkontoZiel
-            If Not NumLeer(AdrRow.Skontofrist) Then
+            If Not Basis.Datentypen.UtilDouble.NumLeer(AdrRow.Skontofrist) Then
                 row.SkontoZiel = AdrRow.Skontofrist
             End If
             row.Skonto = globalVorgaben().SkontoProzent
-            If Not NumLeer(AdrRow.Skonto) Then
+            If Not Basis.Datentypen.UtilDouble.NumLeer(AdrRow.Skonto) Then
                 row.Skonto = AdrRow.Skonto
             End If
 
@@ -312,8 +312,8 @@ Partial Public Class BestellungAnlegen
         Try
             If IsStringLeer(BestellVorgangsNummer) Then
                 If Not KopfAnlegen() Then
-                    EvrovanWpfMsgBox.Show(, , "Es exisitiert bereits eine Bestellung mit der Nummer: " + BestellVorgangsNummer + ". Bitte starten Sie den Vorgang neu",
-                                       "Bestellung bereits vorhanden")
+                    EvrovanWpfMsgBox.Show(Nothing, Nothing, "Es exisitiert bereits eine Bestellung mit der Nummer: " + BestellVorgangsNummer + ". Bitte starten Sie den Vorgang neu",
+                                       "Bestellung bereits vorhanden", "OK")
                     BestellVorgangsNummer = ""
                     Return False
                 End If
@@ -338,7 +338,7 @@ Partial Public Class BestellungAnlegen
         ' A row is written when it is confirmed (OK) or the run is a comparison or auto order, and
         ' when it has an ordered or a stock quantity. A row served entirely from stock is
         ' therefore still written.
-        If (r.OK Or VergleichsBestellung Or AutoModus) And Not (NumLeer(r.Stueck_Bestellt) And NumLeer(r.LagerMenge)) Then
+        If (r.OK Or VergleichsBestellung Or AutoModus) And Not (Basis.Datentypen.UtilDouble.NumLeer(r.Stueck_Bestellt) And Basis.Datentypen.UtilDouble.NumLeer(r.LagerMenge)) Then
             objBestellElemente.KopfNummer = BestellVorgangsNummer
             If NachtraeglichEinlesen Then objBestellElemente.LaufendeNummer = 0
             objBestellElemente.Neu()
@@ -354,10 +354,10 @@ Partial Public Class BestellungAnlegen
                 End If
             End If
             objBestellElemente.Rows(0).PosAusProjekt = r.PosAusProjekt
-            objBestellElemente.Rows(0).UPosLfdZaehler = NZ(r.UPosLfdZaehler, 0)
-            objBestellElemente.Rows(0).AlternativeArtikelNr = NZ(r.AlternativeArtikelNr, "")
-            objBestellElemente.Rows(0).ArtikelNummer = NZ(r.ArtikelNummer, "")
-            objBestellElemente.Rows(0).MatchCode = NZ(r.MatchCode, "")
+            objBestellElemente.Rows(0).UPosLfdZaehler = Basis.Datentypen.UtilDouble.NZ(r.UPosLfdZaehler, 0)
+            objBestellElemente.Rows(0).AlternativeArtikelNr = Basis.Datentypen.UtilString.NZ(r.AlternativeArtikelNr, "")
+            objBestellElemente.Rows(0).ArtikelNummer = Basis.Datentypen.UtilString.NZ(r.ArtikelNummer, "")
+            objBestellElemente.Rows(0).MatchCode = Basis.Datentypen.UtilString.NZ(r.MatchCode, "")
             objBestellElemente.Rows(0).Rabatt = r.Rabatt
             objBestellElemente.Rows(0).Rabatt_2 = 0
             objBestellElemente.Rows(0).Rabatt_3 = 0
@@ -367,15 +367,15 @@ Partial Public Class BestellungAnlegen
             objBestellElemente.Rows(0).Stueck_Bestellt = r.Stueck_Bestellt
             ' With nothing left to order, the line is not flagged for ordering, even if the
             ' selection row was.
-            If NumLeer(r.Stueck_Bestellt) Then
+            If Basis.Datentypen.UtilDouble.NumLeer(r.Stueck_Bestellt) Then
                 objBestellElemente.Rows(0).Bestellen = False
             Else
                 objBestellElemente.Rows(0).Bestellen = r.Bestellen
             End If
             ' Price-comparison orders store both quantities negated, so Stueck 5 is written as -5.
             If Art = Vorgabewerte.eVorgansArten.Bestellung_Mit_Preisvergleich Then
-                objBestellElemente.Rows(0).Stueck = NZ(objBestellElemente.Rows(0).Stueck) * -1
-                objBestellElemente.Rows(0).Stueck_Bestellt = NZ(objBestellElemente.Rows(0).Stueck_Bestellt) * -1
+                objBestellElemente.Rows(0).Stueck = Basis.Datentypen.UtilDouble.NZ(objBestellElemente.Rows(0).Stueck) * -1
+                objBestellElemente.Rows(0).Stueck_Bestellt = Basis.Datentypen.UtilDouble.NZ(objBestellElemente.Rows(0).Stueck_Bestellt) * -1
             End If
             objBestellElemente.Rows(0).LagerMenge = r.LagerMenge
             objBestellElemente.Rows(0).ArtikelIdent = r.ArtikelIdent
@@ -386,7 +386,7 @@ Partial Public Class BestellungAnlegen
             objBestellElemente.Rows(0).Vk1 = r.Vk1
             objBestellElemente.Rows(0).Vk2 = r.Vk2
             Dim EK_Elemente As Double
-            EK_Elemente = NZ(Vorgabewerte.SqlConnector.DLookUp("EK", "Artikel", "HKZ='" + SqlText(r.Hkz) + "' AND BestellNr='" + SqlText(r.BestellNummer) + "'"), 0)
+            EK_Elemente = Basis.Datentypen.UtilDouble.NZ(Vorgabewerte.SqlConnector.DLookUp("EK", "Artikel", "HKZ='" + SqlText(r.Hkz) + "' AND BestellNr='" + SqlText(r.BestellNummer) + "'"), 0)
             objBestellElemente.Rows(0).Artikel_Ek = EK_Elemente
             ' AndAlso binds tighter than OrElse. Outside a comparison the project EK is always
             ' used. In a comparison it is used only with ProjektEKVerwenden; otherwise the EK
@@ -398,12 +398,12 @@ Partial Public Class BestellungAnlegen
             End If
 
             ' An empty EK falls back to the article EK, which is 0 when no article matches.
-            If NumLeer(objBestellElemente.Rows(0).Ek) Then objBestellElemente.Rows(0).Ek = NZ(objBestellElemente.Rows(0).Artikel_Ek)
+            If Basis.Datentypen.UtilDouble.NumLeer(objBestellElemente.Rows(0).Ek) Then objBestellElemente.Rows(0).Ek = Basis.Datentypen.UtilDouble.NZ(objBestellElemente.Rows(0).Artikel_Ek)
 
             ' A missing discount is derived from EK and list price: EK 60 and Vk1 100 give Rabatt
             ' 1 - 60/100 = 0.4. Both values must be non-empty, otherwise Rabatt stays as it was.
-            If NumLeer(objBestellElemente.Rows(0).Rabatt) Then
-                If Not NumLeer(objBestellElemente.Rows(0).Ek) And Not NumLeer(objBestellElemente.Rows(0).Vk1) Then
+            If Basis.Datentypen.UtilDouble.NumLeer(objBestellElemente.Rows(0).Rabatt) Then
+                If Not Basis.Datentypen.UtilDouble.NumLeer(objBestellElemente.Rows(0).Ek) And Not Basis.Datentypen.UtilDouble.NumLeer(objBestellElemente.Rows(0).Vk1) Then
 
                     objBestellElemente.Rows(0).Rabatt = 1 - objBestellElemente.Rows(0).Ek / objBestellElemente.Rows(0).Vk1
 
@@ -417,14 +417,14 @@ Partial Public Class BestellungAnlegen
             Else
                 objBestellElemente.Rows(0).HKZ = "ohne"
             End If
-            objBestellElemente.Rows(0).MengenEinheit = NZ(r.MengenEinheit, "")
+            objBestellElemente.Rows(0).MengenEinheit = Basis.Datentypen.UtilString.NZ(r.MengenEinheit, "")
             objBestellElemente.Rows(0).PreisPer = r.PreisPer
             objBestellElemente.Rows(0).Geliefert = False
             ' With the global MitLagerMenge setting, a line with no ordered quantity is marked
             ' Bestellt because stock alone serves it. The stock quantity is also written back to
             ' the selection row.
-            If Not NumLeer(objBestellElemente.Rows(0).LagerMenge) And globalVorgaben().MitLagerMenge = True Then
-                If NZ(objBestellElemente.Rows(0).Stueck, 0) = 0 Then objBestellElemente.Rows(0).Bestellt = True
+            If Not Basis.Datentypen.UtilDouble.NumLeer(objBestellElemente.Rows(0).LagerMenge) And globalVorgaben().MitLagerMenge = True Then
+                If Basis.Datentypen.UtilDouble.NZ(objBestellElemente.Rows(0).Stueck, 0) = 0 Then objBestellElemente.Rows(0).Bestellt = True
                 r.LagerMenge = objBestellElemente.Rows(0).LagerMenge
                 r.Speichern()
             End If
@@ -435,21 +435,21 @@ Partial Public Class BestellungAnlegen
 
         Else
             ' Dropped lines outside a comparison give their stock back. The earlier
-            ' BuchArt.Bestellung withdrawal is reversed by booking the negative quantity as
-            ' Verkauf on the main warehouse. LagerMenge is then cleared and saved, so the row
+            ' withdrawal (BuchArt.Abgang) is reversed by booking the negative quantity as
+            ' an issue on the main warehouse. LagerMenge is then cleared and saved, so the row
             ' carries no stock share anymore. This also happens when BeiBestandGleichBuchen is off
             ' and nothing was booked.
             If VergleichsBestellung = False And r.OK = False Then
-                If Not NumLeer(r.LagerMenge) And globalVorgaben().MitLagerMenge = True Then
+                If Not Basis.Datentypen.UtilDouble.NumLeer(r.LagerMenge) And globalVorgaben().MitLagerMenge = True Then
                     If globalVorgaben().BeiBestandGleichBuchen Then
                         Dim Buchen As New Quatero.Lager.Buchen(True)
                         Buchen.BuchMenge = r.LagerMenge * -1
                         Buchen.VerkaufAddieren = True
-                        Buchen.BuchungsArt = Quatero.Lager.Buchen.BuchArt.Verkauf 'Rückbuchungvom Verkauf
+                        Buchen.BuchungsArt = Quatero.Lager.Buchen.BuchArt.Abgang 'Rückbuchungvom Verkauf
                         Buchen.HKZ = r.Hkz
                         Buchen.BestellNr = r.BestellNummer
                         Buchen.ArtikelID = r.ArtikelIdent
-                        Buchen.Lager = globalVorgaben().Hauptlager
+                        Buchen.Lager = Quatero.Artikel.Suchen.VorgabenVerwalten.globalVorgaben().Hauptlager
                         Buchen.Kommission = "Bestellung n.b.: " & BestellVorgangsNummer
                         Buchen.AbgangsOrt = "Bestellung"
                         Buchen.Buchen(False)
@@ -491,7 +491,7 @@ Partial Public Class BestellungAnlegen
                 Dim objDs, objDsPositionen As New DataSet
                 objDs.Tables.Add(DT)
                 objDsPositionen.Tables.Add(DTPos)
-                Dim objDruck As New quatero.Druckengine.clsDruckAllgemein(quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Direkte_Druckausgabe, Quatero.Basis.App.ProgPfad.DatenPfad, Quatero.Basis.App.ProgPfad.AnwendungsPfad)
+                Dim objDruck As New quatero.Druckengine.clsDruckAllgemein(quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken, Quatero.Basis.App.ProgPfad.DatenPfad, Quatero.Basis.App.ProgPfad.AnwendungsPfad)
                 objAllgemeinenLLProvider = New quatero.Druckengine.clsAllgemeinerLLDatenProvider(903, Vorlage, objDs, objDsPositionen, "Lagerentnahme")
                 objDruck.AddDocument(objAllgemeinenLLProvider)
             End If
@@ -518,7 +518,7 @@ Partial Public Class BestellungAnlegen
         Dim warte As EvrovanWarteFenster = Nothing
         If globalVorgaben().Bestellwesen_TestModus = False Then
             warte = New EvrovanWarteFenster()
-            warte.Start(, "Artikel werden ermittelt ...")
+            warte.Start(EvrovanWarteFensterAnimationen.Status, "Artikel werden ermittelt ...")
         End If
 
         For Each Row As clsDaten_BestellElementeAuswahl_Row In objBestellElementeAuswahl.Rows
@@ -539,7 +539,7 @@ Partial Public Class BestellungAnlegen
                     End If
 
                     ' An HKZ with no Händler row yields Lieferant_Nummer 0.
-                    Lieferant_Nummer = NZ(Vorgabewerte.SqlConnector.DLookUp("KundenNummer", "Händler", "Nummer='" + SqlText(Row.Hkz) + "'"), 0)
+                    Lieferant_Nummer = Basis.Datentypen.UtilDouble.NZ(Vorgabewerte.SqlConnector.DLookUp("KundenNummer", "Händler", "Nummer='" + SqlText(Row.Hkz) + "'"), 0)
                     Lieferant_Gruppe = Vorgabewerte.SqlConnector.DLookUp("Gruppe", "Adressen", "Nummer=" & CStr((Lieferant_Nummer))) 'Gruppe nachlesen
                     ' A failed header ends the whole run with False. Positions already written for
                     ' earlier suppliers stay.
@@ -626,7 +626,7 @@ Partial Public Class BestellungAnlegen
 
                     propinfo = rowType.GetProperty(proponame)
                     If Not propinfo Is Nothing Then
-                        OK = NZ(propinfo.GetValue(row, Nothing))
+                        OK = Basis.Datentypen.UtilBool.NZ(propinfo.GetValue(row, Nothing))
                     End If
 
                     If OK = True Then
@@ -634,7 +634,7 @@ Partial Public Class BestellungAnlegen
                         proponame = "HKZ_" & i.ToString
                         propinfo = rowType.GetProperty(proponame)
                         If Not propinfo Is Nothing Then
-                            HKZ_Auswahl = NZ(propinfo.GetValue(row, Nothing))
+                            HKZ_Auswahl = Basis.Datentypen.UtilString.NZ(propinfo.GetValue(row, Nothing))
                         End If
 
                         proponame = "BestellNr_" & i.ToString
@@ -642,16 +642,16 @@ Partial Public Class BestellungAnlegen
                         If Not propinfo Is Nothing Then
                             ' Apostrophes in the order number are replaced by a double-quote
                             ' character, and the Artikel lookup below uses that form.
-                            BestellNr_Auswahl = NZ(propinfo.GetValue(row, Nothing)).Replace("'", Chr(34))
+                            BestellNr_Auswahl = Basis.Datentypen.UtilString.NZ(propinfo.GetValue(row, Nothing)).Replace("'", Chr(34))
                         End If
 
                         proponame = "Ek_" & i.ToString
                         propinfo = rowType.GetProperty(proponame)
                         If Not propinfo Is Nothing Then
-                            Ek = NZ(propinfo.GetValue(row, Nothing))
+                            Ek = Basis.Datentypen.UtilDouble.NZ(propinfo.GetValue(row, Nothing))
                         End If
 
-                        IDENT = NZ(Vorgabewerte.SqlConnector.DLookUp("Nummer", "Artikel", "HKZ='" + SqlText(HKZ_Auswahl) + "' AND BestellNr='" + SqlText(BestellNr_Auswahl) + "'"), 0)
+                        IDENT = Basis.Datentypen.UtilDouble.NZ(Vorgabewerte.SqlConnector.DLookUp("Nummer", "Artikel", "HKZ='" + SqlText(HKZ_Auswahl) + "' AND BestellNr='" + SqlText(BestellNr_Auswahl) + "'"), 0)
 
                         VK1 = 0
                         Rabatt = 0
@@ -659,7 +659,7 @@ Partial Public Class BestellungAnlegen
                         ' The selection is filled only when the article exists. EK comes from the
                         ' article price unless the row asks for the project EK. Here Vk2 is set to
                         ' Vk1 without a VAT factor.
-                        If Not NumLeer(IDENT) Then
+                        If Not Basis.Datentypen.UtilDouble.NumLeer(IDENT) Then
                             'Preise nachlesen
 
                             Dim ArtPreise = New Quatero.Artikel.Daten.Preise
@@ -667,16 +667,16 @@ Partial Public Class BestellungAnlegen
                             ArtPreise.ArtikelPreis()
 
                             If RowPreis.ProjektEKVerwenden = False Then Ek = ArtPreise.EK
-                            If Not NumLeer(ArtPreise.VK_Liste) Then VK1 = ArtPreise.VK_Liste
+                            If Not Basis.Datentypen.UtilDouble.NumLeer(ArtPreise.VK_Liste) Then VK1 = ArtPreise.VK_Liste
                             ' Same derivation as elsewhere: EK 45 and list price 60 give Rabatt
                             ' 0.25.
-                            If Not NumLeer(Ek) And Not NumLeer(VK1) Then Rabatt = NZ(1 - Ek / VK1)
+                            If Not Basis.Datentypen.UtilDouble.NumLeer(Ek) And Not Basis.Datentypen.UtilDouble.NumLeer(VK1) Then Rabatt = Basis.Datentypen.UtilDouble.NZ(1 - Ek / VK1)
                             Dim TablemManager As New Quatero.Artikel.Daten.TabellenManagen
                             TablemManager.Ident = IDENT
                             TablemManager.Hkz = HKZ_Auswahl
                             TablemManager.BestellNr = BestellNr_Auswahl
-                            Langtext = TablemManager.ArtikelText(Quatero.Artikel.Daten.Sätze.TextArt_Artikel.Langtext, False)
-                            Langtext = NZ(Langtext).Replace("'", Chr(34))
+                            Langtext = TablemManager.ArtikelText(Quatero.Artikel.Daten.Sätze.TextArt_Artikel.ArtikelText, False)
+                            Langtext = Basis.Datentypen.UtilString.NZ(Langtext).Replace("'", Chr(34))
                             RowPreis.Auswahl_Bestellen = True
                             RowPreis.Auswahl_HKZ = HKZ_Auswahl
                             RowPreis.Auswahl_BestellNummer = BestellNr_Auswahl
@@ -696,16 +696,16 @@ Partial Public Class BestellungAnlegen
                 If HKZFound = False Then
 
 
-                    If MitLagerMengen AndAlso globalVorgaben().BeiBestandGleichBuchen AndAlso Not NumLeer(RowPreis.Auswahl_LagerMenge) Then
+                    If MitLagerMengen AndAlso globalVorgaben().BeiBestandGleichBuchen AndAlso Not Basis.Datentypen.UtilDouble.NumLeer(RowPreis.Auswahl_LagerMenge) Then
                         Buchen = New Quatero.Lager.Buchen(True)
                         Buchen.BuchMenge = RowPreis.Auswahl_LagerMenge * -1
                         Buchen.VerkaufAddieren = True
-                        Buchen.BuchungsArt = Quatero.Lager.Buchen.BuchArt.Verkauf 'Rückbuchungvom Verkauf
+                        Buchen.BuchungsArt = Quatero.Lager.Buchen.BuchArt.Abgang 'Rückbuchungvom Verkauf
                         Buchen.HKZ = RowPreis.Auswahl_HKZ
                         Buchen.BestellNr = RowPreis.Auswahl_BestellNummer
-                        IDENT = NZ(Vorgabewerte.SqlConnector.DLookUp("Nummer", "Artikel", "HKZ='" + SqlText(RowPreis.Auswahl_HKZ) + "' AND BestellNr='" + SqlText(RowPreis.Auswahl_BestellNummer) + "'"), 0)
+                        IDENT = Basis.Datentypen.UtilDouble.NZ(Vorgabewerte.SqlConnector.DLookUp("Nummer", "Artikel", "HKZ='" + SqlText(RowPreis.Auswahl_HKZ) + "' AND BestellNr='" + SqlText(RowPreis.Auswahl_BestellNummer) + "'"), 0)
                         Buchen.ArtikelID = IDENT
-                        Buchen.Lager = globalVorgaben().Hauptlager
+                        Buchen.Lager = Quatero.Artikel.Suchen.VorgabenVerwalten.globalVorgaben().Hauptlager
                         Buchen.Kommission = "Bestellung n.b.: " & BestellVorgangsNummer
                         Buchen.AbgangsOrt = "Bestellung"
                         Buchen.Buchen(False)
@@ -770,7 +770,7 @@ Partial Public Class BestellungAnlegen
         Dim warte As EvrovanWarteFenster = Nothing
         If globalVorgaben().Bestellwesen_TestModus = False Then
             warte = New EvrovanWarteFenster()
-            warte.Start(, "Artikel werden ermittelt ...")
+            warte.Start(EvrovanWarteFensterAnimationen.Status, "Artikel werden ermittelt ...")
         End If
         PositionenErmitteln = False
 
@@ -808,7 +808,7 @@ Partial Public Class BestellungAnlegen
         If globalVorgaben().BestellnummernZusammenfassen = True Then
             If globalVorgaben().Bestellwesen_TestModus = False Then
                 warte = New EvrovanWarteFenster()
-                warte.Start(, "Artikel werden zusammengefasst ...")
+                warte.Start(EvrovanWarteFensterAnimationen.Status, "Artikel werden zusammengefasst ...")
                 objBestellElementeAuswahl.ArtikelZusammenFassen()
                 warte.Close()
                 warte = Nothing
@@ -829,27 +829,26 @@ Partial Public Class BestellungAnlegen
         Try
             System.Diagnostics.Debug.Print("Start AuftragCollectionErstellen:" + Now.TimeOfDay.ToString)
             Dim objPrjAuftrag As New Quatero.Projektauftrag.Datenzugriff.clsProjektauftrag(ProjektNummer)
-            objPrjAuftrag.Init()
             ' PosAusTabelle selects the project status. Delivery notes are filtered by
             ' BestellInfoLS. Auftrag_Positionen and any unknown value use order confirmation.
             ' Angebot is refused.
             If PosAusTabelle = "Auftrag_Positionen_Lieferscheine" Then
-                objStored.PosColAuftrag = objPrjAuftrag.get_PositionenZuStatus(Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.RechnungLieferscheine, BestellInfoLS, True)
+                objStored.PosColAuftrag = objPrjAuftrag.PositionenZuStatus(Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.StatusLieferschein, BestellInfoLS, True)
             ElseIf PosAusTabelle = "Auftrag_Positionen_Angebot" Then
-                EvrovanWpfMsgBox.Show("Bestellwesen", "xx", "Für den Status Angebot sind keine Bestellungen möglich. Bitte wechseln Sie das Projekt in den Status Auftragsbestätigung oder Rechnung / Lieferschein", "Keine Bestellung möglich")
+                EvrovanWpfMsgBox.Show("Bestellwesen", "xx", "Für den Status Angebot sind keine Bestellungen möglich. Bitte wechseln Sie das Projekt in den Status Auftragsbestätigung oder Rechnung / Lieferschein", "Keine Bestellung möglich", "OK")
                 Return False
             ElseIf PosAusTabelle = "Auftrag_Positionen" Then
-                objStored.PosColAuftrag = objPrjAuftrag.get_PositionenZuStatus(Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.AuftragsBestätigung, "", True)
+                objStored.PosColAuftrag = objPrjAuftrag.PositionenZuStatus(Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.StatusAuftragBestätigung, "", True)
             ElseIf PosAusTabelle = "ohne" Then
                 ' No collection is fetched for "ohne". With a new Storeds, the Nothing check below
                 ' then ends the run with a second message.
-                EvrovanWpfMsgBox.Show("Bestellwesen", "xx", "Für den aktuellen Status ist keine Bestellung möglich. Bitte wechseln Sie das Projekt in den Status Auftragsbestätigung oder Rechnung / Lieferschein", "Keine Bestellung möglich")
+                EvrovanWpfMsgBox.Show("Bestellwesen", "xx", "Für den aktuellen Status ist keine Bestellung möglich. Bitte wechseln Sie das Projekt in den Status Auftragsbestätigung oder Rechnung / Lieferschein", "Keine Bestellung möglich", "OK")
             Else
-                objStored.PosColAuftrag = objPrjAuftrag.get_PositionenZuStatus(Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.AuftragsBestätigung, "", True)
+                objStored.PosColAuftrag = objPrjAuftrag.PositionenZuStatus(Quatero.Projektauftrag.Datenzugriff.evrovanProjektauftrag.TypAuftragStatus.StatusAuftragBestätigung, "", True)
             End If
 
             If objStored.PosColAuftrag Is Nothing Then
-                EvrovanWpfMsgBox.show(,,"Keine zu bestellenden Positionen im Auftrag vorhanden", "Nichts zu bestellen")
+                EvrovanWpfMsgBox.Show(Nothing, Nothing,"Keine zu bestellenden Positionen im Auftrag vorhanden", "Nichts zu bestellen", "OK")
                 Result = False
                 ' Exit Function inside Try still returns Result, which was set to False just
                 ' before.
@@ -965,21 +964,21 @@ Partial Public Class BestellungAnlegen
         objBestellElementeAuswahl.Rows(0).PosAusProjekt = AuftragDatenRow.PosAusProjekt
         objBestellElementeAuswahl.Rows(0).UPosLfdZaehler = AuftragDatenRow.UPosLfdZaehler
         objBestellElementeAuswahl.Rows(0).ArtikelIdent = ArtikelInfos.ArtikelID
-        objBestellElementeAuswahl.Rows(0).ArtikelNummer = NZ(ArtikelInfos.ArtikelNummer)
+        objBestellElementeAuswahl.Rows(0).ArtikelNummer = Basis.Datentypen.UtilString.NZ(ArtikelInfos.ArtikelNummer)
         objBestellElementeAuswahl.Rows(0).Bestellen = True
-        objBestellElementeAuswahl.Rows(0).MatchCode = NZ(ArtikelInfos.Matchcode, "")
+        objBestellElementeAuswahl.Rows(0).MatchCode = Basis.Datentypen.UtilString.NZ(ArtikelInfos.Matchcode, "")
         objBestellElementeAuswahl.Rows(0).LagerMenge = AuftragDatenRow.MengeAusLager
-        objBestellElementeAuswahl.Rows(0).Stueck_Bestellt = NZ(AuftragDatenRow.BestellMenge, 0)
-        objBestellElementeAuswahl.Rows(0).Stueck = NZ(AuftragDatenRow.BestellMenge, 0)
-        objBestellElementeAuswahl.Rows(0).Rabatt = NZ(AuftragDatenRow.Rabatt, 0)
-        objBestellElementeAuswahl.Rows(0).Vk1 = NZ(AuftragDatenRow.Vk1, 0)
-        objBestellElementeAuswahl.Rows(0).Vk2 = NZ(AuftragDatenRow.Vk2, 0)
+        objBestellElementeAuswahl.Rows(0).Stueck_Bestellt = Basis.Datentypen.UtilDouble.NZ(AuftragDatenRow.BestellMenge, 0)
+        objBestellElementeAuswahl.Rows(0).Stueck = Basis.Datentypen.UtilDouble.NZ(AuftragDatenRow.BestellMenge, 0)
+        objBestellElementeAuswahl.Rows(0).Rabatt = Basis.Datentypen.UtilDouble.NZ(AuftragDatenRow.Rabatt, 0)
+        objBestellElementeAuswahl.Rows(0).Vk1 = Basis.Datentypen.UtilDouble.NZ(AuftragDatenRow.Vk1, 0)
+        objBestellElementeAuswahl.Rows(0).Vk2 = Basis.Datentypen.UtilDouble.NZ(AuftragDatenRow.Vk2, 0)
         objBestellElementeAuswahl.Rows(0).Bestellen = True
-        objBestellElementeAuswahl.Rows(0).Ek = NZ(AuftragDatenRow.EK, 0)
-        objBestellElementeAuswahl.Rows(0).Mwst = NZ(AuftragDatenRow.Mwst, "")
-        objBestellElementeAuswahl.Rows(0).Text1 = NZ(AuftragDatenRow.Text1, "")
-        objBestellElementeAuswahl.Rows(0).Text2 = NZ(AuftragDatenRow.Text2, "")
-        objBestellElementeAuswahl.Rows(0).Text3 = NZ(AuftragDatenRow.Text3, "")
+        objBestellElementeAuswahl.Rows(0).Ek = Basis.Datentypen.UtilDouble.NZ(AuftragDatenRow.EK, 0)
+        objBestellElementeAuswahl.Rows(0).Mwst = Basis.Datentypen.UtilString.NZ(AuftragDatenRow.Mwst, "")
+        objBestellElementeAuswahl.Rows(0).Text1 = Basis.Datentypen.UtilString.NZ(AuftragDatenRow.Text1, "")
+        objBestellElementeAuswahl.Rows(0).Text2 = Basis.Datentypen.UtilString.NZ(AuftragDatenRow.Text2, "")
+        objBestellElementeAuswahl.Rows(0).Text3 = Basis.Datentypen.UtilString.NZ(AuftragDatenRow.Text3, "")
         ' The article long text is fetched only when all of these hold: MitLangText is on, the
         ' project row has no long text of its own, the article is known (ID not -1), and HKZ and
         ' BestellNr are set.
@@ -991,10 +990,10 @@ Partial Public Class BestellungAnlegen
             TabManager.Ident = AuftragDatenRow.ArtikelIdent
             TabManager.Hkz = AuftragDatenRow.HKZ
             TabManager.BestellNr = AuftragDatenRow.BestellNr
-            objBestellElementeAuswahl.Rows(0).Langtext = TabManager.ArtikelText(Quatero.Artikel.Daten.Sätze.TextArt_Artikel.Langtext, False)
+            objBestellElementeAuswahl.Rows(0).Langtext = TabManager.ArtikelText(Quatero.Artikel.Daten.Sätze.TextArt_Artikel.ArtikelText, False)
 
         Else
-            objBestellElementeAuswahl.Rows(0).Langtext = NZ(AuftragDatenRow.Langtext, "")
+            objBestellElementeAuswahl.Rows(0).Langtext = Basis.Datentypen.UtilString.NZ(AuftragDatenRow.Langtext, "")
         End If
         If Not IsStringLeer(AuftragDatenRow.BestellNr) Then objBestellElementeAuswahl.Rows(0).BestellNummer = AuftragDatenRow.BestellNr
         If Not IsStringLeer(ArtikelInfos.Bestellen_BeiHkz) Then objBestellElementeAuswahl.Rows(0).HKZ = ArtikelInfos.Bestellen_BeiHkz
@@ -1009,7 +1008,7 @@ Partial Public Class BestellungAnlegen
         End If
         objBestellElementeAuswahl.Rows(0).Speichern()
         ' Keeps the EK of the row just saved as the fallback Ek_1 for RevArtikelSuchen.
-        ReferenzEK = NZ(objBestellElementeAuswahl.Rows(0).Ek, 0)
+        ReferenzEK = Basis.Datentypen.UtilDouble.NZ(objBestellElementeAuswahl.Rows(0).Ek, 0)
         ' Price rows are built in comparison and in auto mode.
         If VergleichsBestellung = True OrElse AutoModus Then
             RevArtikelSuchen(objBestellElementeAuswahl.rows(0).Sort, ArtikelInfos)
@@ -1113,38 +1112,38 @@ Partial Public Class BestellungAnlegen
         objBestellElementeAuswahl.Rows(0).PositionsNummer = RegieDatenRow.PositionsNummer
         objBestellElementeAuswahl.Rows(0).PosAusProjekt = RegieDatenRow.PosAusProjekt
         objBestellElementeAuswahl.Rows(0).ArtikelIdent = ArtikelInfos.ArtikelID
-        objBestellElementeAuswahl.Rows(0).AlternativeArtikelNr = NZ(RegieDatenRow.AlternativeArtikelNr, "")
-        objBestellElementeAuswahl.Rows(0).ArtikelNummer = NZ(RegieDatenRow.ArtikelNummer)
+        objBestellElementeAuswahl.Rows(0).AlternativeArtikelNr = Basis.Datentypen.UtilString.NZ(RegieDatenRow.AlternativeArtikelNr, "")
+        objBestellElementeAuswahl.Rows(0).ArtikelNummer = Basis.Datentypen.UtilString.NZ(RegieDatenRow.ArtikelNummer)
         objBestellElementeAuswahl.Rows(0).Bestellen = True
-        objBestellElementeAuswahl.Rows(0).MatchCode = NZ(RegieDatenRow.MatchCode, "")
+        objBestellElementeAuswahl.Rows(0).MatchCode = Basis.Datentypen.UtilString.NZ(RegieDatenRow.MatchCode, "")
         objBestellElementeAuswahl.Rows(0).LagerMenge = RegieDatenRow.MengeAusLager
-        objBestellElementeAuswahl.Rows(0).Stueck_Bestellt = NZ(RegieDatenRow.BestellMenge, 0)
-        objBestellElementeAuswahl.Rows(0).Stueck = NZ(RegieDatenRow.BestellMenge, 0)
-        objBestellElementeAuswahl.Rows(0).Rabatt = NZ(Bestell_Rabatt, 0)
-        objBestellElementeAuswahl.Rows(0).Mwst = NZ(RegieDatenRow.Mwst, "")
+        objBestellElementeAuswahl.Rows(0).Stueck_Bestellt = Basis.Datentypen.UtilDouble.NZ(RegieDatenRow.BestellMenge, 0)
+        objBestellElementeAuswahl.Rows(0).Stueck = Basis.Datentypen.UtilDouble.NZ(RegieDatenRow.BestellMenge, 0)
+        objBestellElementeAuswahl.Rows(0).Rabatt = Basis.Datentypen.UtilDouble.NZ(Bestell_Rabatt, 0)
+        objBestellElementeAuswahl.Rows(0).Mwst = Basis.Datentypen.UtilString.NZ(RegieDatenRow.Mwst, "")
         ' An empty VAT key defaults to "1".
         If IsStringLeer(objBestellElementeAuswahl.Rows(0).Mwst) Then
             objBestellElementeAuswahl.Rows(0).Mwst = "1"
         End If
         ' Lines with Kennziffer "ZU" get EK 0 and no sales prices.
         If RegieDatenRow.Kennziffer <> "ZU" Then
-            objBestellElementeAuswahl.Rows(0).Vk1 = NZ(RegieDatenRow.Vk1, 0)
+            objBestellElementeAuswahl.Rows(0).Vk1 = Basis.Datentypen.UtilDouble.NZ(RegieDatenRow.Vk1, 0)
             ' A missing Vk1 falls back to EK. The derived discount then becomes 0: 1 - 80/80 = 0.
-            If NumLeer(objBestellElementeAuswahl.Rows(0).Vk1) Then objBestellElementeAuswahl.Rows(0).Vk1 = NZ(RegieDatenRow.EK, 0)
+            If Basis.Datentypen.UtilDouble.NumLeer(objBestellElementeAuswahl.Rows(0).Vk1) Then objBestellElementeAuswahl.Rows(0).Vk1 = Basis.Datentypen.UtilDouble.NZ(RegieDatenRow.EK, 0)
             ' Vk2 is Vk1 scaled by the factor GetMwstFaktor returns for the row's VAT key.
             objBestellElementeAuswahl.Rows(0).Vk2 = objBestellElementeAuswahl.Rows(0).Vk1 * globalVorgaben().GetMwstFaktor(objBestellElementeAuswahl.Rows(0).Mwst, True, False)
             objBestellElementeAuswahl.Rows(0).Bestellen = True
             objBestellElementeAuswahl.Rows(0).Ek = RegieDatenRow.EK
             ' EK 80 and Vk1 100 give Rabatt 0.2.
-            If Not NumLeer(RegieDatenRow.EK) And Not NumLeer(objBestellElementeAuswahl.Rows(0).Vk1) Then objBestellElementeAuswahl.Rows(0).Rabatt = 1 - objBestellElementeAuswahl.Rows(0).Ek / objBestellElementeAuswahl.Rows(0).Vk1
+            If Not Basis.Datentypen.UtilDouble.NumLeer(RegieDatenRow.EK) And Not Basis.Datentypen.UtilDouble.NumLeer(objBestellElementeAuswahl.Rows(0).Vk1) Then objBestellElementeAuswahl.Rows(0).Rabatt = 1 - objBestellElementeAuswahl.Rows(0).Ek / objBestellElementeAuswahl.Rows(0).Vk1
         Else
             objBestellElementeAuswahl.Rows(0).Bestellen = False
             objBestellElementeAuswahl.Rows(0).Ek = 0
 
         End If
-        objBestellElementeAuswahl.Rows(0).Text1 = NZ(RegieDatenRow.Text1, "")
-        objBestellElementeAuswahl.Rows(0).Text2 = NZ(RegieDatenRow.Text2, "")
-        objBestellElementeAuswahl.Rows(0).Text3 = NZ(RegieDatenRow.Text3, "")
+        objBestellElementeAuswahl.Rows(0).Text1 = Basis.Datentypen.UtilString.NZ(RegieDatenRow.Text1, "")
+        objBestellElementeAuswahl.Rows(0).Text2 = Basis.Datentypen.UtilString.NZ(RegieDatenRow.Text2, "")
+        objBestellElementeAuswahl.Rows(0).Text3 = Basis.Datentypen.UtilString.NZ(RegieDatenRow.Text3, "")
         ' Here the article long text is loaded without checking MitLangText.
         If IsStringLeer(RegieDatenRow.Langtext) AndAlso Not ArtikelInfos.ArtikelID = -1 AndAlso Not IsStringLeer(RegieDatenRow.HKZ) AndAlso Not IsStringLeer(RegieDatenRow.BestellNr) Then
             ArtikelInfos.Langtext = ""
@@ -1154,7 +1153,7 @@ Partial Public Class BestellungAnlegen
             TabManager.Ident = RegieDatenRow.ArtikelIdent
             TabManager.Hkz = RegieDatenRow.HKZ
             TabManager.BestellNr = RegieDatenRow.BestellNr
-            objBestellElementeAuswahl.Rows(0).Langtext = TabManager.ArtikelText(Quatero.Artikel.Daten.Sätze.TextArt_Artikel.Langtext, False)
+            objBestellElementeAuswahl.Rows(0).Langtext = TabManager.ArtikelText(Quatero.Artikel.Daten.Sätze.TextArt_Artikel.ArtikelText, False)
 
         Else
             objBestellElementeAuswahl.Rows(0).Langtext = RegieDatenRow.Langtext
@@ -1171,7 +1170,7 @@ Partial Public Class BestellungAnlegen
             objBestellElementeAuswahl.Rows(0).OK = True
         End If
         objBestellElementeAuswahl.Rows(0).Speichern()
-        ReferenzEK = NZ(objBestellElementeAuswahl.Rows(0).Ek, 0)
+        ReferenzEK = Basis.Datentypen.UtilDouble.NZ(objBestellElementeAuswahl.Rows(0).Ek, 0)
         ' Price rows are built only in comparison mode.
         If VergleichsBestellung = True Then
             RevArtikelSuchen(objBestellElementeAuswahl.rows(0).Sort, ArtikelInfos)
@@ -1216,7 +1215,7 @@ Partial Public Class BestellungAnlegen
             ' Main-warehouse stock is deducted only when VonLager is a different store.
             Stored.WhereStr = WhereStr
             'Solle der Bestand des Hauptlagers abgezogen werden?
-            If VonLager <> Quatero.Artikel.Daten.VorgabenVerwalten.globalVorgaben().Hauptlager Then
+            If VonLager <> Quatero.Artikel.Suchen.VorgabenVerwalten.globalVorgaben().Hauptlager Then
                 Stored.LagerBestandDesHauptLagersAbziehen = True
             Else
                 Stored.LagerBestandDesHauptLagersAbziehen = False
@@ -1264,29 +1263,29 @@ Partial Public Class BestellungAnlegen
         ' No Sort is set before Neu here, unlike the project and Regie paths.
         objBestellElementeAuswahl.Neu(True)
         objBestellElementeAuswahl.Rows(0).ArtikelIdent = ArtikelInfos.ArtikelID
-        objBestellElementeAuswahl.Rows(0).AlternativeArtikelNr = NZ(lagerdatenrow.AlternativeArtikelNr, "")
-        objBestellElementeAuswahl.Rows(0).ArtikelNummer = NZ(lagerdatenrow.ArtikelNummer)
+        objBestellElementeAuswahl.Rows(0).AlternativeArtikelNr = Basis.Datentypen.UtilString.NZ(lagerdatenrow.AlternativeArtikelNr, "")
+        objBestellElementeAuswahl.Rows(0).ArtikelNummer = Basis.Datentypen.UtilString.NZ(lagerdatenrow.ArtikelNummer)
         objBestellElementeAuswahl.Rows(0).Bestellen = True
-        objBestellElementeAuswahl.Rows(0).MatchCode = NZ(lagerdatenrow.MatchCode, "")
-        Dim MengeAusTabelle = NZ(lagerdatenrow.BestellMenge, 0)
+        objBestellElementeAuswahl.Rows(0).MatchCode = Basis.Datentypen.UtilString.NZ(lagerdatenrow.MatchCode, "")
+        Dim MengeAusTabelle = Basis.Datentypen.UtilDouble.NZ(lagerdatenrow.BestellMenge, 0)
         objBestellElementeAuswahl.Rows(0).LagerMenge = lagerdatenrow.MengeAusLager
         objBestellElementeAuswahl.Rows(0).Stueck_Bestellt = MengeAusTabelle
         objBestellElementeAuswahl.Rows(0).Stueck = MengeAusTabelle
-        objBestellElementeAuswahl.Rows(0).Ek = NZ(ArtikelInfos.EK, 0)
-        objBestellElementeAuswahl.Rows(0).Vk1 = NZ(ArtikelInfos.ListenVk, 0)
+        objBestellElementeAuswahl.Rows(0).Ek = Basis.Datentypen.UtilDouble.NZ(ArtikelInfos.EK, 0)
+        objBestellElementeAuswahl.Rows(0).Vk1 = Basis.Datentypen.UtilDouble.NZ(ArtikelInfos.ListenVk, 0)
         ' Vk2 uses the factor for VAT key "1", whatever the row's Mwst.
-        objBestellElementeAuswahl.Rows(0).Vk2 = NZ(ArtikelInfos.ListenVk, 0) * globalVorgaben().GetMwstFaktor(CStr(1), True, False)
+        objBestellElementeAuswahl.Rows(0).Vk2 = Basis.Datentypen.UtilDouble.NZ(ArtikelInfos.ListenVk, 0) * globalVorgaben().GetMwstFaktor(CStr(1), True, False)
         ' Bestell_Rabatt is only the fallback. A discount derived from EK and list price replaces
         ' it: EK 30 and list price 50 give 0.4.
-        objBestellElementeAuswahl.Rows(0).Rabatt = NZ(Bestell_Rabatt, 0)
-        If Not NumLeer(ArtikelInfos.EK) And Not NumLeer(ArtikelInfos.ListenVk) Then
+        objBestellElementeAuswahl.Rows(0).Rabatt = Basis.Datentypen.UtilDouble.NZ(Bestell_Rabatt, 0)
+        If Not Basis.Datentypen.UtilDouble.NumLeer(ArtikelInfos.EK) And Not Basis.Datentypen.UtilDouble.NumLeer(ArtikelInfos.ListenVk) Then
             objBestellElementeAuswahl.Rows(0).Rabatt = 1 - ArtikelInfos.EK / ArtikelInfos.ListenVk
         End If
 
-        objBestellElementeAuswahl.Rows(0).Mwst = NZ(lagerdatenrow.Mwst, "")
-        objBestellElementeAuswahl.Rows(0).Text1 = NZ(lagerdatenrow.Text1, "")
-        objBestellElementeAuswahl.Rows(0).Text2 = NZ(lagerdatenrow.Text2, "")
-        objBestellElementeAuswahl.Rows(0).Text3 = NZ(lagerdatenrow.Text3, "")
+        objBestellElementeAuswahl.Rows(0).Mwst = Basis.Datentypen.UtilString.NZ(lagerdatenrow.Mwst, "")
+        objBestellElementeAuswahl.Rows(0).Text1 = Basis.Datentypen.UtilString.NZ(lagerdatenrow.Text1, "")
+        objBestellElementeAuswahl.Rows(0).Text2 = Basis.Datentypen.UtilString.NZ(lagerdatenrow.Text2, "")
+        objBestellElementeAuswahl.Rows(0).Text3 = Basis.Datentypen.UtilString.NZ(lagerdatenrow.Text3, "")
         ' The long text is fetched whenever the article is known, without checking MitLangText.
         If Not ArtikelInfos.ArtikelID = -1 AndAlso Not IsStringLeer(lagerdatenrow.HKZ) AndAlso Not IsStringLeer(lagerdatenrow.BestellNr) Then
             ArtikelInfos.Langtext = ""
@@ -1295,7 +1294,7 @@ Partial Public Class BestellungAnlegen
             TabManager.Ident = lagerdatenrow.ArtikelIdent
             TabManager.Hkz = lagerdatenrow.HKZ
             TabManager.BestellNr = lagerdatenrow.BestellNr
-            objBestellElementeAuswahl.Rows(0).Langtext = TabManager.ArtikelText(Quatero.Artikel.Daten.Sätze.TextArt_Artikel.Langtext, False)
+            objBestellElementeAuswahl.Rows(0).Langtext = TabManager.ArtikelText(Quatero.Artikel.Daten.Sätze.TextArt_Artikel.ArtikelText, False)
 
         End If
         If Not IsStringLeer(lagerdatenrow.BestellNr) Then objBestellElementeAuswahl.Rows(0).BestellNummer = lagerdatenrow.BestellNr
@@ -1311,7 +1310,7 @@ Partial Public Class BestellungAnlegen
         End If
 
         objBestellElementeAuswahl.Rows(0).Speichern()
-        ReferenzEK = NZ(objBestellElementeAuswahl.Rows(0).Ek, 0)
+        ReferenzEK = Basis.Datentypen.UtilDouble.NZ(objBestellElementeAuswahl.Rows(0).Ek, 0)
         If VergleichsBestellung = True Then
             RevArtikelSuchen(objBestellElementeAuswahl.rows(0).Sort, ArtikelInfos)
         End If
@@ -1326,7 +1325,7 @@ Partial Public Class BestellungAnlegen
     ''' data, only column set 1 is filled.
     ''' </summary>
     Private Sub RevArtikelSuchen(ByVal Sort As String, ByVal ArtikelInfos As Quatero.Artikel.Daten.Sätze.ArtikelSuchSatzDefinition)
-        If Not AutoModus AndAlso Not IsStringLeer(ArtikelInfos.ReferenzNummer) AndAlso Not NumLeer(ArtikelInfos.ArtikelID) AndAlso Not IsStringLeer(ArtikelInfos.HKZ) AndAlso Not IsStringLeer(ArtikelInfos.BestellNr) Then
+        If Not AutoModus AndAlso Not IsStringLeer(ArtikelInfos.ReferenzNummer) AndAlso Not Basis.Datentypen.UtilDouble.NumLeer(ArtikelInfos.ArtikelID) AndAlso Not IsStringLeer(ArtikelInfos.HKZ) AndAlso Not IsStringLeer(ArtikelInfos.BestellNr) Then
             Dim Revar As New Quatero.Artikel.Daten.Sätze.ReferenzArtikel(ArtikelInfos.HKZ, ArtikelInfos.BestellNr, ArtikelInfos.ReferenzNummer, False)
             If Revar.Vorhanden Then
                 objBestellElementeAuswahlPreise.Sort = Sort
@@ -1342,10 +1341,10 @@ Partial Public Class BestellungAnlegen
                     Dim tab = New Quatero.Artikel.Daten.Preise()
                     tab.Ident = Artikelsatz.ArtikelID
                     tab.ArtikelPreis()
-                    objBestellElementeAuswahlPreise.Rows(0).Set_Property("HKZ_" + Trim(Str(i)), NZ(Artikelsatz.HKZ, ""))
-                    objBestellElementeAuswahlPreise.Rows(0).Set_Property("BestellNr_" + Trim(Str(i)), NZ(Artikelsatz.BestellNr, ""))
-                    objBestellElementeAuswahlPreise.Rows(0).Set_Property("Ek_" + Trim(Str(i)), NZ(tab.EK, 0))
-                    objBestellElementeAuswahlPreise.Rows(0).Set_Property("HauptArtikel_" + Trim(Str(i)), NZ(Artikelsatz.HauptArtikel, False))
+                    objBestellElementeAuswahlPreise.Rows(0).Set_Property("HKZ_" + Trim(Str(i)), Basis.Datentypen.UtilString.NZ(Artikelsatz.HKZ, ""))
+                    objBestellElementeAuswahlPreise.Rows(0).Set_Property("BestellNr_" + Trim(Str(i)), Basis.Datentypen.UtilString.NZ(Artikelsatz.BestellNr, ""))
+                    objBestellElementeAuswahlPreise.Rows(0).Set_Property("Ek_" + Trim(Str(i)), Basis.Datentypen.UtilDouble.NZ(tab.EK, 0))
+                    objBestellElementeAuswahlPreise.Rows(0).Set_Property("HauptArtikel_" + Trim(Str(i)), Basis.Datentypen.UtilBool.NZ(Artikelsatz.HauptArtikel, False))
                     objBestellElementeAuswahlPreise.Rows(0).Speichern()
                 Next
             End If
@@ -1355,9 +1354,9 @@ Partial Public Class BestellungAnlegen
             ' It is replaced by the article EK when the article is known.
             objBestellElementeAuswahlPreise.Sort = Sort
             objBestellElementeAuswahlPreise.Neu()
-            objBestellElementeAuswahlPreise.Rows(0).HKZ_1 = NZ(ArtikelInfos.HKZ, "")
-            objBestellElementeAuswahlPreise.Rows(0).BestellNr_1 = NZ(ArtikelInfos.BestellNr, "")
-            If Not NZ(ArtikelInfos.ArtikelID, 0) = -1 AndAlso Not IsStringLeer(ArtikelInfos.HKZ) AndAlso Not IsStringLeer(ArtikelInfos.BestellNr) Then
+            objBestellElementeAuswahlPreise.Rows(0).HKZ_1 = Basis.Datentypen.UtilString.NZ(ArtikelInfos.HKZ, "")
+            objBestellElementeAuswahlPreise.Rows(0).BestellNr_1 = Basis.Datentypen.UtilString.NZ(ArtikelInfos.BestellNr, "")
+            If Not Basis.Datentypen.UtilDouble.NZ(ArtikelInfos.ArtikelID, 0) = -1 AndAlso Not IsStringLeer(ArtikelInfos.HKZ) AndAlso Not IsStringLeer(ArtikelInfos.BestellNr) Then
 
 
                 Dim tabrow As New Quatero.Artikel.Daten.Preise()
@@ -1366,7 +1365,7 @@ Partial Public Class BestellungAnlegen
                 ReferenzEK = tabrow.EK
             End If
             objBestellElementeAuswahlPreise.Rows(0).Ek_1 = ReferenzEK
-            objBestellElementeAuswahlPreise.Rows(0).HauptArtikel_1 = NZ(Vorgabewerte.SqlConnector.DLookUp("HauptArtikel", "Artikel", "Nummer=" + CStr(ArtikelInfos.ArtikelID)))
+            objBestellElementeAuswahlPreise.Rows(0).HauptArtikel_1 = Basis.Datentypen.UtilBool.NZ(Vorgabewerte.SqlConnector.DLookUp("HauptArtikel", "Artikel", "Nummer=" + CStr(ArtikelInfos.ArtikelID)))
             objBestellElementeAuswahlPreise.Rows(0).Speichern()
         End If
     End Sub
@@ -1391,7 +1390,7 @@ Partial Public Class BestellungAnlegen
             If Not IsStringLeer(SuchHKZ) And Not IsStringLeer(SuchBestellNr) Then
                 hkzwechsel = True
                 If DatenQuelle <> Vorgabewerte.eDatenQuelle.Lager AndAlso SourceTabelleRow IsNot Nothing Then
-                    If NumLeer(SourceTabelleRow.A_Nummer) Then
+                    If Basis.Datentypen.UtilDouble.NumLeer(SourceTabelleRow.A_Nummer) Then
                         _ArtikelFoundBestellt = False
                     Else
                         ArtikelInfos.HKZ = SourceTabelleRow.Hkz
@@ -1403,19 +1402,19 @@ Partial Public Class BestellungAnlegen
                         ' article is actually ordered from.
                         If Not IsStringLeer(SourceTabelleRow.A_Bestellen_BeiHkz) Then ArtikelInfos.Bestellen_BeiHkz = SourceTabelleRow.A_Bestellen_BeiHkz
                         ArtikelInfos.ReferenzNummer = SourceTabelleRow.A_RevNummer
-                        ArtikelInfos.PreisPer = NZ(SourceTabelleRow.A_PreisPer())
-                        ArtikelInfos.MengenEinheit = NZ(SourceTabelleRow.A_MengenEInheit)
+                        ArtikelInfos.PreisPer = Basis.Datentypen.UtilDouble.NZ(SourceTabelleRow.A_PreisPer())
+                        ArtikelInfos.MengenEinheit = Basis.Datentypen.UtilString.NZ(SourceTabelleRow.A_MengenEInheit)
                     End If
                 Else
-                    If NumLeer(lagerdatenrow.A_Nummer) Then
+                    If Basis.Datentypen.UtilDouble.NumLeer(lagerdatenrow.A_Nummer) Then
                         _ArtikelFoundBestellt = False
                     Else
                         If Not IsStringLeer(lagerdatenrow.A_Bestellen_BeiHkz) Then ArtikelInfos.Bestellen_BeiHkz = lagerdatenrow.A_Bestellen_BeiHkz
                         ArtikelInfos.HKZ = lagerdatenrow.HKZ
                         ArtikelInfos.BestellNr = lagerdatenrow.BestellNr
-                        ArtikelInfos.ReferenzNummer = NZ(lagerdatenrow.A_RevNummer, "")
-                        ArtikelInfos.PreisPer = NZ(lagerdatenrow.A_PreisPer())
-                        ArtikelInfos.MengenEinheit = NZ(lagerdatenrow.A_MengenEInheit)
+                        ArtikelInfos.ReferenzNummer = Basis.Datentypen.UtilString.NZ(lagerdatenrow.A_RevNummer, "")
+                        ArtikelInfos.PreisPer = Basis.Datentypen.UtilDouble.NZ(lagerdatenrow.A_PreisPer())
+                        ArtikelInfos.MengenEinheit = Basis.Datentypen.UtilString.NZ(lagerdatenrow.A_MengenEInheit)
                     End If
                     ArtikelInfos.ArtikelID = lagerdatenrow.A_Nummer
                 End If
@@ -1496,7 +1495,7 @@ Partial Public Class BestellungAnlegen
             ElseIf DatenVon = Vorgabewerte.eDatenQuelle.Projekt Then
                 BestellInfo = "AB " + ProjektNummer
                 BestellInfoLieferSchein = "AB " + BestellInfoLS
-                Zusatz = " AND UPosLfdZaehler=" & NZ(UPosLfdZaehler, 0)
+                Zusatz = " AND UPosLfdZaehler=" & Basis.Datentypen.UtilDouble.NZ(UPosLfdZaehler, 0)
             Else
                 Exit Sub
             End If
@@ -1508,35 +1507,35 @@ Partial Public Class BestellungAnlegen
                 DT = Vorgabewerte.SqlConnector.GetData("SELECT BestellKopf.Art, BestellKopf.Nummer, BestellKopf.BestellInfo, BestellElemente.Stueck_Bestellt,BestellElemente.LagerMenge,BestellElemente.Stueck FROM BestellKopf INNER JOIN BestellElemente ON BestellKopf.Nummer = BestellElemente.KopfNummer WHERE BestellKopf.ART=" & CInt(VorgangsArt) & " AND BestellKopf.BestellInfoLS='" + SqlText(BestellInfoLieferSchein) + "' AND BestellKopf.BestellInfo='" + SqlText(BestellInfo) + "' AND BestellElemente.PosAusProjekt='" + SqlText(PosAusProjekt) + "'" & Zusatz)
             End If
             For Each DataRow As DataRow In DT.Rows
-                If Not NZ(DataRow("Stueck_Bestellt")) Or Not NZ(DataRow("LagerMenge"), 0) And Not NZ(DataRow("Stueck"), 0) Then
+                If Not Basis.Datentypen.UtilBool.NZ(DataRow("Stueck_Bestellt")) Or Not Basis.Datentypen.UtilBool.NZ(DataRow("LagerMenge"), 0) And Not Basis.Datentypen.UtilBool.NZ(DataRow("Stueck"), 0) Then
                     If DataRow("Art") <> Vorgabewerte.eArt.Reklamation Then
                         ' Normal orders subtract the ordered quantity plus the stock quantity. For
                         ' example, a need of 10 with an earlier Stueck_Bestellt of 4 and
                         ' LagerMenge of 2 leaves 4.
-                        Menge = Menge - (NZ(DataRow("Stueck_Bestellt"), 0) + NZ(DataRow("LagerMenge"), 0))
+                        Menge = Menge - (Basis.Datentypen.UtilDouble.NZ(DataRow("Stueck_Bestellt"), 0) + Basis.Datentypen.UtilDouble.NZ(DataRow("LagerMenge"), 0))
                     Else
                         ' For a Reklamation, Stueck_Bestellt is multiplied by -1 before it is
                         ' subtracted, so a positive value raises Menge: 4 - (3 × -1) = 7.
-                        Menge = Menge - NZ(DataRow("Stueck_Bestellt"), 0) * -1
+                        Menge = Menge - Basis.Datentypen.UtilDouble.NZ(DataRow("Stueck_Bestellt"), 0) * -1
                     End If
 
                 End If
             Next
             ' Menge never goes below 0, so an earlier over-order ends at 0. Callers skip rows
             ' whose Menge is then empty.
-            If NZ(Menge) < 0 Then Menge = 0
+            If Basis.Datentypen.UtilDouble.NZ(Menge) < 0 Then Menge = 0
         End Sub
 
         Private Sub Auftrag_UnterPositionenInCollection(objAuftragRow As Quatero.Projektauftrag.Datenzugriff.clsUnterposition, BestellInfoLS As String, Rabatt As Double, objHauptAuftragRow As Quatero.Projektauftrag.Datenzugriff.clsAuftragPosition)
             Dim NewColRow As New BestellungAnlegen.Auftrag_BestellungDatenRow
-            NewColRow.HKZ = NZ(objAuftragRow.HKZ, "")
-            NewColRow.BestellNr = NZ(objAuftragRow.BestellNummer, "")
+            NewColRow.HKZ = Basis.Datentypen.UtilString.NZ(objAuftragRow.HKZ, "")
+            NewColRow.BestellNr = Basis.Datentypen.UtilString.NZ(objAuftragRow.BestellNummer, "")
             Dim ArtikelDT As DataTable
             ArtikelDT = Vorgabewerte.SqlConnector.GetData("Select Nummer,Bestellen_BeiHKZ,Revnummer FROM Artikel WHERE HKZ='" + SqlText(NewColRow.HKZ) + "' AND BestellNr='" + SqlText(NewColRow.BestellNr) + "'")
             If ArtikelDT IsNot Nothing AndAlso ArtikelDT.Rows.Count > 0 Then
-                NewColRow.A_Bestellen_BeiHkz = NZ(ArtikelDT.Rows(0)("Bestellen_BeiHKZ"))
-                NewColRow.A_RevNummer = NZ(ArtikelDT.Rows(0)("Revnummer"))
-                NewColRow.ArtikelIdent = NZ(ArtikelDT.Rows(0)("Nummer"))
+                NewColRow.A_Bestellen_BeiHkz = Basis.Datentypen.UtilString.NZ(ArtikelDT.Rows(0)("Bestellen_BeiHKZ"))
+                NewColRow.A_RevNummer = Basis.Datentypen.UtilString.NZ(ArtikelDT.Rows(0)("Revnummer"))
+                NewColRow.ArtikelIdent = Basis.Datentypen.UtilInt.NZ(ArtikelDT.Rows(0)("Nummer"))
             End If
             ' Damit das Sortieren funktioniert wird die Lfd.Nummer vorne mit Nullen aufgefüllt
             ' 200 + Unterposition Lfd.Nummer + 000 (Anstelle Lfd.Nummer von Unterposition den Counter nehmen)
@@ -1551,10 +1550,10 @@ Partial Public Class BestellungAnlegen
             End If
             NewColRow.PosAusProjekt = objHauptAuftragRow.LfdZaehler
             NewColRow.UPosLfdZaehler = objAuftragRow.UPosLfdZaehler
-            NewColRow.MatchCode = NZ(objAuftragRow.MATCHCODE, "")
-            Dim BestellMenge As Double = NZ(objAuftragRow.MengeAusmultipliziert, 0)
+            NewColRow.MatchCode = Basis.Datentypen.UtilString.NZ(objAuftragRow.MATCHCODE, "")
+            Dim BestellMenge As Double = Basis.Datentypen.UtilDouble.NZ(objAuftragRow.MengeAusmultipliziert, 0)
             Bestell_Menge_Errechnen(objBestellungen.ProjektNummer, Vorgabewerte.eDatenQuelle.Projekt, NewColRow.PosAusProjekt, BestellMenge, 0, objBestellungen.Art, BestellInfoLS)
-            If NumLeer(BestellMenge) Then
+            If Basis.Datentypen.UtilDouble.NumLeer(BestellMenge) Then
                 Exit Sub
             End If
             NewColRow.BestellMenge = BestellMenge
@@ -1571,50 +1570,50 @@ Partial Public Class BestellungAnlegen
                 Else
                     NewColRow.BestellMenge = NewColRow.BestellMenge - NewColRow.MengeAusLager
                 End If
-                If Not NumLeer(NewColRow.MengeAusLager) Then
+                If Not Basis.Datentypen.UtilDouble.NumLeer(NewColRow.MengeAusLager) Then
                     'BuchenParameter anlegen.
                     Dim Buchen = New Quatero.Lager.Buchen(True)
 
                     'Buchungsmenge festlegen.
                     Buchen.BuchMenge = NewColRow.MengeAusLager
-                    Buchen.BuchungsArt = Quatero.Lager.Buchen.BuchArt.Bestellung
+                    Buchen.BuchungsArt = Quatero.Lager.Buchen.BuchArt.Abgang
 
                     Buchen.HKZ = NewColRow.HKZ
                     Buchen.BestellNr = NewColRow.BestellNr
                     'Artikeldaten festlegen.
                     Buchen.ArtikelID = NewColRow.ArtikelIdent
 
-                    Buchen.Lager = Quatero.Artikel.Daten.VorgabenVerwalten.globalVorgaben().Hauptlager
+                    Buchen.Lager = Quatero.Artikel.Suchen.VorgabenVerwalten.globalVorgaben().Hauptlager
 
                     Buchen.Kommission = "Bestellung: " + objBestellungen.BestellVorgangsNummer
                     Buchen.AbgangsOrt = "Bestellung"
                     Buchen.Buchen(False)
                 End If
             End If
-            NewColRow.A_PreisPer = NZ(objAuftragRow.PreisPro, 0)
-            NewColRow.A_MengenEInheit = NZ(objAuftragRow.Einheit, "")
-            NewColRow.Text1 = NZ(objAuftragRow.Kurz1, "")
-            NewColRow.Text2 = NZ(objAuftragRow.Kurz2, "")
-            NewColRow.Text3 = NZ(objAuftragRow.Kurz3, "")
-            NewColRow.Langtext = NZ(objAuftragRow.Langtext, "")
-            NewColRow.ArtikelNummer = NZ(objAuftragRow.ArtikelNummer, "")
-            NewColRow.Mwst = NZ(objAuftragRow.MWSTID, "")
+            NewColRow.A_PreisPer = Basis.Datentypen.UtilDouble.NZ(objAuftragRow.PreisPro, 0)
+            NewColRow.A_MengenEInheit = Basis.Datentypen.UtilString.NZ(objAuftragRow.Einheit, "")
+            NewColRow.Text1 = Basis.Datentypen.UtilString.NZ(objAuftragRow.Kurz1, "")
+            NewColRow.Text2 = Basis.Datentypen.UtilString.NZ(objAuftragRow.Kurz2, "")
+            NewColRow.Text3 = Basis.Datentypen.UtilString.NZ(objAuftragRow.Kurz3, "")
+            NewColRow.Langtext = Basis.Datentypen.UtilString.NZ(objAuftragRow.Langtext, "")
+            NewColRow.ArtikelNummer = Basis.Datentypen.UtilString.NZ(objAuftragRow.ArtikelNummer, "")
+            NewColRow.Mwst = Basis.Datentypen.UtilString.NZ(objAuftragRow.MWSTID, "")
 
 
-            If Not NumLeer(objAuftragRow.PreisInfoPreis) And NZ(objAuftragRow.PreisInfoArt, "") = "Brutto" Then
+            If Not Basis.Datentypen.UtilDouble.NumLeer(objAuftragRow.PreisInfoPreis) And Basis.Datentypen.UtilString.NZ(objAuftragRow.PreisInfoArt, "") = "Brutto" Then
                 NewColRow.Vk1 = objAuftragRow.PreisInfoPreis
             Else
-                If NumLeer(objAuftragRow.EP) And NumLeer(objAuftragRow.Multi) Then
+                If Basis.Datentypen.UtilDouble.NumLeer(objAuftragRow.EP) And Basis.Datentypen.UtilDouble.NumLeer(objAuftragRow.Multi) Then
                     NewColRow.Vk1 = objAuftragRow.EP * objAuftragRow.Multi
                 Else
-                    NewColRow.Vk1 = NZ(objAuftragRow.EP, 0)
+                    NewColRow.Vk1 = Basis.Datentypen.UtilDouble.NZ(objAuftragRow.EP, 0)
                 End If
             End If
 
-            NewColRow.Vk2 = NZ(NewColRow.Vk1 * globalVorgaben().GetMwstFaktor(CStr(1), True, False))
-            NewColRow.EK = NZ(objAuftragRow.EP, 0)
+            NewColRow.Vk2 = Basis.Datentypen.UtilDouble.NZ(NewColRow.Vk1 * globalVorgaben().GetMwstFaktor(CStr(1), True, False))
+            NewColRow.EK = Basis.Datentypen.UtilDouble.NZ(objAuftragRow.EP, 0)
             NewColRow.Rabatt = Rabatt
-            If Not NumLeer(NewColRow.EK) And Not NumLeer(NewColRow.Vk1) Then
+            If Not Basis.Datentypen.UtilDouble.NumLeer(NewColRow.EK) And Not Basis.Datentypen.UtilDouble.NumLeer(NewColRow.Vk1) Then
                 NewColRow.Rabatt = 1 - NewColRow.EK / NewColRow.Vk1
             End If
             NewColRow.A_Nummer = NewColRow.ArtikelIdent
@@ -1626,14 +1625,14 @@ Partial Public Class BestellungAnlegen
 
         Private Sub AuftragDatenInCollection(objAuftragRow As Quatero.Projektauftrag.Datenzugriff.clsAuftragPosition, ByVal BestellInfoLS As String, ByVal Rabatt As Double)
             Dim NewColRow As New BestellungAnlegen.Auftrag_BestellungDatenRow
-            NewColRow.HKZ = NZ(objAuftragRow.HKZ, "")
-            NewColRow.BestellNr = NZ(objAuftragRow.BestellNummer, "")
+            NewColRow.HKZ = Basis.Datentypen.UtilString.NZ(objAuftragRow.HKZ, "")
+            NewColRow.BestellNr = Basis.Datentypen.UtilString.NZ(objAuftragRow.BestellNummer, "")
             Dim ArtikelDT As DataTable
             ArtikelDT = Vorgabewerte.SqlConnector.GetData("Select Nummer,Bestellen_BeiHKZ,Revnummer FROM Artikel WHERE HKZ='" + SqlText(NewColRow.HKZ) + "' AND BestellNr='" + SqlText(NewColRow.BestellNr) + "'")
             If ArtikelDT IsNot Nothing AndAlso ArtikelDT.Rows.Count > 0 Then
-                NewColRow.A_Bestellen_BeiHkz = NZ(ArtikelDT.Rows(0)("Bestellen_BeiHKZ"))
-                NewColRow.A_RevNummer = NZ(ArtikelDT.Rows(0)("Revnummer"))
-                NewColRow.ArtikelIdent = NZ(ArtikelDT.Rows(0)("Nummer"))
+                NewColRow.A_Bestellen_BeiHkz = Basis.Datentypen.UtilString.NZ(ArtikelDT.Rows(0)("Bestellen_BeiHKZ"))
+                NewColRow.A_RevNummer = Basis.Datentypen.UtilString.NZ(ArtikelDT.Rows(0)("Revnummer"))
+                NewColRow.ArtikelIdent = Basis.Datentypen.UtilInt.NZ(ArtikelDT.Rows(0)("Nummer"))
             End If
             ' Main positions sort by their LfdNummer as it is.
             NewColRow.Sort = objAuftragRow.LfdNummer
@@ -1643,10 +1642,10 @@ Partial Public Class BestellungAnlegen
                 NewColRow.PositionsNummer = ""
             End If
             NewColRow.PosAusProjekt = objAuftragRow.LfdZaehler
-            NewColRow.MatchCode = NZ(objAuftragRow.MATCHCODE, "")
-            Dim BestellMenge As Double = NZ(objAuftragRow.MengeAusmultipliziert, 0)
+            NewColRow.MatchCode = Basis.Datentypen.UtilString.NZ(objAuftragRow.MATCHCODE, "")
+            Dim BestellMenge As Double = Basis.Datentypen.UtilDouble.NZ(objAuftragRow.MengeAusmultipliziert, 0)
             Bestell_Menge_Errechnen(objBestellungen.ProjektNummer, Vorgabewerte.eDatenQuelle.Projekt, NewColRow.PosAusProjekt, BestellMenge, 0, objBestellungen.Art, BestellInfoLS)
-            If NumLeer(BestellMenge) Then
+            If Basis.Datentypen.UtilDouble.NumLeer(BestellMenge) Then
                 Exit Sub
             End If
             NewColRow.BestellMenge = BestellMenge
@@ -1662,20 +1661,20 @@ Partial Public Class BestellungAnlegen
 
                     NewColRow.BestellMenge = NewColRow.BestellMenge - NewColRow.MengeAusLager
                 End If
-                If globalVorgaben().BeiBestandGleichBuchen AndAlso Not NumLeer(NewColRow.MengeAusLager) Then
+                If globalVorgaben().BeiBestandGleichBuchen AndAlso Not Basis.Datentypen.UtilDouble.NumLeer(NewColRow.MengeAusLager) Then
                     'BuchenParameter anlegen.
                     Dim Buchen As New Quatero.Lager.Buchen(True)
 
                     'Buchungsmenge festlegen.
                     Buchen.BuchMenge = NewColRow.MengeAusLager
-                    Buchen.BuchungsArt = Quatero.Lager.Buchen.BuchArt.Bestellung
+                    Buchen.BuchungsArt = Quatero.Lager.Buchen.BuchArt.Abgang
 
                     Buchen.HKZ = NewColRow.HKZ
                     Buchen.BestellNr = NewColRow.BestellNr
                     'Artikeldaten festlegen.
                     Buchen.ArtikelID = NewColRow.ArtikelIdent
 
-                    Buchen.Lager = Quatero.Artikel.Daten.VorgabenVerwalten.globalVorgaben().Hauptlager
+                    Buchen.Lager = Quatero.Artikel.Suchen.VorgabenVerwalten.globalVorgaben().Hauptlager
 
                     Buchen.Kommission = "Bestellung: " + objBestellungen.BestellVorgangsNummer
 
@@ -1684,28 +1683,28 @@ Partial Public Class BestellungAnlegen
                     Buchen.Buchen(False)
                 End If
             End If
-            NewColRow.A_PreisPer = NZ(objAuftragRow.PreisPro, 0)
-            NewColRow.A_MengenEInheit = NZ(objAuftragRow.Einheit, "")
-            NewColRow.Text1 = NZ(objAuftragRow.Kurz1, "")
-            NewColRow.Text2 = NZ(objAuftragRow.Kurz2, "")
-            NewColRow.Text3 = NZ(objAuftragRow.Kurz3, "")
-            NewColRow.Langtext = NZ(objAuftragRow.Langtext, "")
-            NewColRow.ArtikelNummer = NZ(objAuftragRow.ArtikelNummer, "")
-            NewColRow.Mwst = NZ(objAuftragRow.MWSTID, "")
-            If Not NumLeer(objAuftragRow.PreisInfoPreis) And NZ(objAuftragRow.PreisInfoArt, "") = "Brutto" Then
+            NewColRow.A_PreisPer = Basis.Datentypen.UtilDouble.NZ(objAuftragRow.PreisPro, 0)
+            NewColRow.A_MengenEInheit = Basis.Datentypen.UtilString.NZ(objAuftragRow.Einheit, "")
+            NewColRow.Text1 = Basis.Datentypen.UtilString.NZ(objAuftragRow.Kurz1, "")
+            NewColRow.Text2 = Basis.Datentypen.UtilString.NZ(objAuftragRow.Kurz2, "")
+            NewColRow.Text3 = Basis.Datentypen.UtilString.NZ(objAuftragRow.Kurz3, "")
+            NewColRow.Langtext = Basis.Datentypen.UtilString.NZ(objAuftragRow.Langtext, "")
+            NewColRow.ArtikelNummer = Basis.Datentypen.UtilString.NZ(objAuftragRow.ArtikelNummer, "")
+            NewColRow.Mwst = Basis.Datentypen.UtilString.NZ(objAuftragRow.MWSTID, "")
+            If Not Basis.Datentypen.UtilDouble.NumLeer(objAuftragRow.PreisInfoPreis) And Basis.Datentypen.UtilString.NZ(objAuftragRow.PreisInfoArt, "") = "Brutto" Then
                 NewColRow.Vk1 = objAuftragRow.PreisInfoPreis
             Else
-                If NumLeer(objAuftragRow.EP) And NumLeer(objAuftragRow.Multi) Then
+                If Basis.Datentypen.UtilDouble.NumLeer(objAuftragRow.EP) And Basis.Datentypen.UtilDouble.NumLeer(objAuftragRow.Multi) Then
                     NewColRow.Vk1 = objAuftragRow.EP * objAuftragRow.Multi
                 Else
-                    NewColRow.Vk1 = NZ(objAuftragRow.EP, 0)
+                    NewColRow.Vk1 = Basis.Datentypen.UtilDouble.NZ(objAuftragRow.EP, 0)
                 End If
             End If
 
-            NewColRow.Vk2 = NZ(NewColRow.Vk1 * globalVorgaben().GetMwstFaktor(CStr(1), True, False))
-            NewColRow.EK = NZ(objAuftragRow.EP, 0)
+            NewColRow.Vk2 = Basis.Datentypen.UtilDouble.NZ(NewColRow.Vk1 * globalVorgaben().GetMwstFaktor(CStr(1), True, False))
+            NewColRow.EK = Basis.Datentypen.UtilDouble.NZ(objAuftragRow.EP, 0)
             NewColRow.Rabatt = Rabatt
-            If Not NumLeer(NewColRow.EK) And Not NumLeer(NewColRow.Vk1) Then
+            If Not Basis.Datentypen.UtilDouble.NumLeer(NewColRow.EK) And Not Basis.Datentypen.UtilDouble.NumLeer(NewColRow.Vk1) Then
                 NewColRow.Rabatt = 1 - NewColRow.EK / NewColRow.Vk1
             End If
             NewColRow.A_Nummer = NewColRow.ArtikelIdent
@@ -1745,7 +1744,7 @@ Partial Public Class BestellungAnlegen
                             ' The same applies to a flagged package start: NextPositionFürKalk
                             ' jumps past the whole package.
                             objAuftragRow = CType(objAuftragRow.NextPositionFürKalk(), Quatero.Projektauftrag.Datenzugriff.clsAuftragPosition)
-                        ElseIf objAuftragRow.MengeAusmultipliziert > 0 AndAlso objAuftragRow.Zeilentyp <> 130 AndAlso objAuftragRow.Zeilentyp <> Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Arbeitszeit AndAlso objAuftragRow.IsPositionMitPreis() AndAlso (Not objAuftragRow.Alternativ OrElse objBestellungen.MitAlternativ) AndAlso (Not objAuftragRow.Eventual AndAlso Not objAuftragRow.Ignorieren) AndAlso objAuftragRow.Zeilentyp <> Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Kostenpositionen Then
+                        ElseIf objAuftragRow.MengeAusmultipliziert > 0 AndAlso objAuftragRow.Zeilentyp <> 130 AndAlso objAuftragRow.Zeilentyp <> Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.ArbeitszeitPosition AndAlso objAuftragRow.IsPositionMitPreis() AndAlso (Not objAuftragRow.Alternativ OrElse objBestellungen.MitAlternativ) AndAlso (Not objAuftragRow.Eventual AndAlso Not objAuftragRow.Ignorieren) AndAlso objAuftragRow.Zeilentyp <> Quatero.Basis.evrovanProjektauftrag.AuftragPositionsarten.Kostenpositionen Then
 
                             ' A position reaches this point only if it has a quantity above 0 and
                             ' a price. Its Zeilentyp must not be 130, Arbeitszeit or
@@ -1825,9 +1824,9 @@ Partial Public Class BestellungAnlegen
                     ' and auto order) or MitAlternativ. When that holds, the row is taken whatever
                     ' its Kennziffer. Otherwise the ElseIf skips every row whose Kennziffer is not
                     ' "AP", so only "AP" rows go on.
-                    If (NZ(KleinTeilElementeRow("Kennziffer"), "") = "AV" Or NZ(KleinTeilElementeRow("Kennziffer"), "") = "AA") And objBestellungen.Art = Vorgabewerte.eVorgansArten.Bestellung_Automodus Or objBestellungen.MitAlternativ Then
+                    If (Basis.Datentypen.UtilString.NZ(KleinTeilElementeRow("Kennziffer"), "") = "AV" Or Basis.Datentypen.UtilString.NZ(KleinTeilElementeRow("Kennziffer"), "") = "AA") And objBestellungen.Art = Vorgabewerte.eVorgansArten.Bestellung_Automodus Or objBestellungen.MitAlternativ Then
 
-                    ElseIf NZ(KleinTeilElementeRow("Kennziffer"), "") <> "AP" Or NZ(KleinTeilElementeRow("Kennziffer"), "") = "ZU" And Not globalVorgaben().MitZuschlag Then
+                    ElseIf Basis.Datentypen.UtilString.NZ(KleinTeilElementeRow("Kennziffer"), "") <> "AP" Or Basis.Datentypen.UtilString.NZ(KleinTeilElementeRow("Kennziffer"), "") = "ZU" And Not globalVorgaben().MitZuschlag Then
                         Continue For
                     End If
 
@@ -1838,7 +1837,7 @@ Partial Public Class BestellungAnlegen
                     If Not IsStringLeer(KleinTeilElementeRow("Paket")) Then
                         If KleinTeilElementeRow("Paket") = "A" Then
                             ru = True
-                            p = NZ(KleinTeilElementeRow("Stueck"), 0)
+                            p = Basis.Datentypen.UtilDouble.NZ(KleinTeilElementeRow("Stueck"), 0)
                         ElseIf KleinTeilElementeRow("Paket") = "E" Then
                             ru = False
                         End If
@@ -1849,9 +1848,9 @@ Partial Public Class BestellungAnlegen
                     ' example, package Stueck 3 and an inner row with Stueck 2 give menge 6.
                     ' Outside a package p is 1, so menge equals Stueck.
                     If ru Then
-                        menge = NZ(KleinTeilElementeRow("Stueck"), 0)
+                        menge = Basis.Datentypen.UtilDouble.NZ(KleinTeilElementeRow("Stueck"), 0)
                     Else
-                        menge = NZ(KleinTeilElementeRow("Stueck"), 0) * p
+                        menge = Basis.Datentypen.UtilDouble.NZ(KleinTeilElementeRow("Stueck"), 0) * p
                     End If
 
                     ' In total-only mode nothing is deducted for earlier orders or stock. The sum
@@ -1860,10 +1859,10 @@ Partial Public Class BestellungAnlegen
                         GesamtMengeAuftrag = GesamtMengeAuftrag + menge
                     Else
                         Dim newCollRow As New BestellungAnlegen.Regie_BestellungDatenRow
-                        newCollRow.Kennziffer = NZ(KleinTeilElementeRow("Kennziffer"))
-                        newCollRow.ArtikelIdent = NZ(KleinTeilElementeRow("ArtikelIdent"), 0)
-                        newCollRow.HKZ = NZ(KleinTeilElementeRow("HKZ"), "")
-                        newCollRow.BestellNr = NZ(KleinTeilElementeRow("BestellNummer"), "")
+                        newCollRow.Kennziffer = Basis.Datentypen.UtilString.NZ(KleinTeilElementeRow("Kennziffer"))
+                        newCollRow.ArtikelIdent = Basis.Datentypen.UtilDouble.NZ(KleinTeilElementeRow("ArtikelIdent"), 0)
+                        newCollRow.HKZ = Basis.Datentypen.UtilString.NZ(KleinTeilElementeRow("HKZ"), "")
+                        newCollRow.BestellNr = Basis.Datentypen.UtilString.NZ(KleinTeilElementeRow("BestellNummer"), "")
 
                         ' Six-digit sort key with leading zeros, so text order follows
                         ' LaufendeNummer. For 42: 42 + 1000000 = 1000042, and the right six digits
@@ -1879,15 +1878,15 @@ Partial Public Class BestellungAnlegen
                         Else
                             newCollRow.PositionsNummer = ""
                         End If
-                        newCollRow.AlternativeArtikelNr = NZ(KleinTeilElementeRow("AlternativeArtikelNr"), "")
-                        newCollRow.MatchCode = NZ(KleinTeilElementeRow("MatchCode"), "")
-                        newCollRow.Rabatt = NZ(KleinTeilElementeRow("Rabatt"))
+                        newCollRow.AlternativeArtikelNr = Basis.Datentypen.UtilString.NZ(KleinTeilElementeRow("AlternativeArtikelNr"), "")
+                        newCollRow.MatchCode = Basis.Datentypen.UtilString.NZ(KleinTeilElementeRow("MatchCode"), "")
+                        newCollRow.Rabatt = Basis.Datentypen.UtilDouble.NZ(KleinTeilElementeRow("Rabatt"))
                         'Bestell Menge festlegen.
                         Bestell_Menge_Errechnen(KleinTeilElementeRow("KopfNummer"), Vorgabewerte.eDatenQuelle.Regie, newCollRow.PosAusProjekt, menge, 0, objBestellungen.Art, BestellInfoLS)
                         ' A row with nothing left to order is skipped. When it closes a package, p
                         ' must still go back to 1 here, because Continue For bypasses the reset at
                         ' the end of the loop.
-                        If NumLeer(menge) Then
+                        If Basis.Datentypen.UtilDouble.NumLeer(menge) Then
                             If Not IsStringLeer(KleinTeilElementeRow("Paket")) Then
                                 If KleinTeilElementeRow("Paket") = "E" Then
                                     p = 1
@@ -1899,7 +1898,7 @@ Partial Public Class BestellungAnlegen
                         newCollRow.BestellMenge = menge
                         ' Rows without ArtikelIdent never take stock. The stock share is capped at
                         ' the open quantity, as in the project paths.
-                        If objBestellungen.MitLagerMengen And Not NumLeer(newCollRow.ArtikelIdent) Then
+                        If objBestellungen.MitLagerMengen And Not Basis.Datentypen.UtilDouble.NumLeer(newCollRow.ArtikelIdent) Then
                             newCollRow.MengeAusLager = DiverseFunktionen.LagerMengeBerechnen(newCollRow.ArtikelIdent, newCollRow.HKZ, newCollRow.BestellNr)
                             If newCollRow.MengeAusLager > newCollRow.BestellMenge Then
                                 newCollRow.MengeAusLager = newCollRow.BestellMenge
@@ -1907,24 +1906,24 @@ Partial Public Class BestellungAnlegen
                             Else
                                 newCollRow.BestellMenge = newCollRow.BestellMenge - newCollRow.MengeAusLager
                             End If
-                            ' The withdrawal is booked on the main warehouse as BuchArt.Bestellung
+                            ' The withdrawal is booked on the main warehouse as BuchArt.Abgang
                             ' straight away. If the line is dropped later, BestellDatenSchreiben
                             ' or BestellAusWahlTabelleAufbereiten book it back as a negative
                             ' Verkauf.
-                            If Not NumLeer(newCollRow.MengeAusLager) AndAlso globalVorgaben().BeiBestandGleichBuchen Then
+                            If Not Basis.Datentypen.UtilDouble.NumLeer(newCollRow.MengeAusLager) AndAlso globalVorgaben().BeiBestandGleichBuchen Then
                                 'BuchenParameter anlegen.
                                 Dim Buchen = New Quatero.Lager.Buchen(True)
 
                                 'Buchungsmenge festlegen.
                                 Buchen.BuchMenge = newCollRow.MengeAusLager
-                                Buchen.BuchungsArt = Quatero.Lager.Buchen.BuchArt.Bestellung
+                                Buchen.BuchungsArt = Quatero.Lager.Buchen.BuchArt.Abgang
 
                                 Buchen.HKZ = newCollRow.HKZ
                                 Buchen.BestellNr = newCollRow.BestellNr
                                 'Artikeldaten festlegen.
                                 Buchen.ArtikelID = newCollRow.ArtikelIdent
 
-                                Buchen.Lager = Quatero.Artikel.Daten.VorgabenVerwalten.globalVorgaben().Hauptlager
+                                Buchen.Lager = Quatero.Artikel.Suchen.VorgabenVerwalten.globalVorgaben().Hauptlager
 
                                 Buchen.Kommission = "Bestellung: " + objBestellungen.BestellVorgangsNummer
 
@@ -1933,25 +1932,25 @@ Partial Public Class BestellungAnlegen
                                 Buchen.Buchen(False)
                             End If
                         End If
-                        newCollRow.Text1 = NZ(KleinTeilElementeRow("Text1"), "")
-                        newCollRow.Text2 = NZ(KleinTeilElementeRow("Text2"), "")
-                        newCollRow.Text3 = NZ(KleinTeilElementeRow("Text3"), "")
+                        newCollRow.Text1 = Basis.Datentypen.UtilString.NZ(KleinTeilElementeRow("Text1"), "")
+                        newCollRow.Text2 = Basis.Datentypen.UtilString.NZ(KleinTeilElementeRow("Text2"), "")
+                        newCollRow.Text3 = Basis.Datentypen.UtilString.NZ(KleinTeilElementeRow("Text3"), "")
 
-                        newCollRow.Langtext = NZ(KleinTeilElementeRow("Langtext"), "")
+                        newCollRow.Langtext = Basis.Datentypen.UtilString.NZ(KleinTeilElementeRow("Langtext"), "")
 
-                        newCollRow.ArtikelNummer = NZ(KleinTeilElementeRow("ArtikelNummer"), "")
+                        newCollRow.ArtikelNummer = Basis.Datentypen.UtilString.NZ(KleinTeilElementeRow("ArtikelNummer"), "")
 
-                        newCollRow.Mwst = NZ(KleinTeilElementeRow("Mwst"), "")
-                        Debug.Print(NZ(KleinTeilElementeRow("Vk1")))
-                        newCollRow.Vk1 = NZ(KleinTeilElementeRow("Vk1"))
-                        newCollRow.Vk2 = NZ(KleinTeilElementeRow("Vk2"))
-                        newCollRow.EK = NZ(KleinTeilElementeRow("EK"))
-                        newCollRow.A_RevNummer = NZ(KleinTeilElementeRow("A_RevNummer"), "")
-                        newCollRow.A_PreisPer = NZ(KleinTeilElementeRow("A_PreisPer"), 0)
-                        newCollRow.A_MengenEInheit = NZ(KleinTeilElementeRow("A_MengenEInheit"), "")
-                        newCollRow.A_Nummer = NZ(KleinTeilElementeRow("A_Nummer"), 0)
-                        newCollRow.A_Bestellen_BeiHkz = NZ(KleinTeilElementeRow("A_Bestellen_BeiHkz"), "")
-                        newCollRow.A_HauptWarenGruppe = NZ(KleinTeilElementeRow("A_HauptWarenGruppe"), "")
+                        newCollRow.Mwst = Basis.Datentypen.UtilString.NZ(KleinTeilElementeRow("Mwst"), "")
+                        Debug.Print(Basis.Datentypen.UtilDouble.NZ(KleinTeilElementeRow("Vk1")))
+                        newCollRow.Vk1 = Basis.Datentypen.UtilDouble.NZ(KleinTeilElementeRow("Vk1"))
+                        newCollRow.Vk2 = Basis.Datentypen.UtilDouble.NZ(KleinTeilElementeRow("Vk2"))
+                        newCollRow.EK = Basis.Datentypen.UtilDouble.NZ(KleinTeilElementeRow("EK"))
+                        newCollRow.A_RevNummer = Basis.Datentypen.UtilString.NZ(KleinTeilElementeRow("A_RevNummer"), "")
+                        newCollRow.A_PreisPer = Basis.Datentypen.UtilDouble.NZ(KleinTeilElementeRow("A_PreisPer"), 0)
+                        newCollRow.A_MengenEInheit = Basis.Datentypen.UtilString.NZ(KleinTeilElementeRow("A_MengenEInheit"), "")
+                        newCollRow.A_Nummer = Basis.Datentypen.UtilDouble.NZ(KleinTeilElementeRow("A_Nummer"), 0)
+                        newCollRow.A_Bestellen_BeiHkz = Basis.Datentypen.UtilString.NZ(KleinTeilElementeRow("A_Bestellen_BeiHkz"), "")
+                        newCollRow.A_HauptWarenGruppe = Basis.Datentypen.UtilString.NZ(KleinTeilElementeRow("A_HauptWarenGruppe"), "")
                         colBestellungen.Add(newCollRow)
 
                     End If
@@ -1985,7 +1984,7 @@ Partial Public Class BestellungAnlegen
             SqlCommand1.CommandText = "Bestellung_NachLagerMengen"
             SqlCommand1.Parameters.AddWithValue("@AuffuellArt", objBestellungen.AuffuellArt)
             SqlCommand1.Parameters.AddWithValue("@IN_Lager_VerplantVonBestandAbziehen", globalVorgaben().BeiBestandGleichBuchen)
-            SqlCommand1.Parameters.AddWithValue("@IN_Lager_VerplantMitReferenzArtikel", Quatero.Artikel.Daten.VorgabenVerwalten.globalVorgaben().Artikel_LagerEigenenHändlerBuchen)
+            SqlCommand1.Parameters.AddWithValue("@IN_Lager_VerplantMitReferenzArtikel", Quatero.Artikel.Suchen.VorgabenVerwalten.globalVorgaben().Artikel_LagerEigenenHändlerBuchen)
             SqlCommand1.Parameters.AddWithValue("@IN_Wherestr", WhereStr)
             dt = Vorgabewerte.SqlConnector.GetData(SqlCommand1)
             colBestellungen.Clear()
@@ -2001,8 +2000,8 @@ Partial Public Class BestellungAnlegen
 
                     newCollRow.Lagernummer = MyDataRow("Lagernummer")
                     newCollRow.ArtikelIdent = MyDataRow("ArtikelIdent")
-                    newCollRow.HKZ = NZ(MyDataRow("HKZ"), "")
-                    newCollRow.BestellNr = NZ(MyDataRow("BestellNr"), "")
+                    newCollRow.HKZ = Basis.Datentypen.UtilString.NZ(MyDataRow("HKZ"), "")
+                    newCollRow.BestellNr = Basis.Datentypen.UtilString.NZ(MyDataRow("BestellNr"), "")
                     newCollRow.Min_Bestand = MyDataRow("[Min Bestand]")
                     newCollRow.Max_Bestand = MyDataRow("[Max Bestand]")
                     newCollRow.Opt_Bestand = MyDataRow("[Opt Bestand]")
@@ -2015,7 +2014,7 @@ Partial Public Class BestellungAnlegen
                     ' and MengeAusLager 4. Need 3 with main stock 5 gives MengeAusLager 3 and
                     ' BestellMenge 0. Nothing is booked here; the share is only recorded.
                     If LagerBestandDesHauptLagersAbziehen Then
-                        newCollRow.MengeAusLager = NZ(Vorgabewerte.SqlConnector.DLookUp("LagerBestand", "LagerKopf", "Lagernummer=" & Quatero.Artikel.Daten.VorgabenVerwalten.globalVorgaben().Hauptlager & " AND HKZ='" & SqlText(NZ(MyDataRow("HKZ"), "")) & "' AND BestellNr='" & SqlText(NZ(MyDataRow("BestellNr"), "")) & "'"), 0)
+                        newCollRow.MengeAusLager = Basis.Datentypen.UtilDouble.NZ(Vorgabewerte.SqlConnector.DLookUp("LagerBestand", "LagerKopf", "Lagernummer=" & Quatero.Artikel.Suchen.VorgabenVerwalten.globalVorgaben().Hauptlager & " AND HKZ='" & SqlText(Basis.Datentypen.UtilString.NZ(MyDataRow("HKZ"), "")) & "' AND BestellNr='" & SqlText(Basis.Datentypen.UtilString.NZ(MyDataRow("BestellNr"), "")) & "'"), 0)
                         If newCollRow.BestellMenge >= newCollRow.MengeAusLager Then
                             newCollRow.BestellMenge = newCollRow.BestellMenge - newCollRow.MengeAusLager
                         Else
@@ -2024,19 +2023,19 @@ Partial Public Class BestellungAnlegen
 
                         End If
                     End If
-                    newCollRow.ArtikelNummer = NZ(MyDataRow("ArtikelNummer"), "")
-                    newCollRow.Text1 = NZ(MyDataRow("Text1"), "")
-                    newCollRow.Text2 = NZ(MyDataRow("Text2"), "")
-                    newCollRow.Text3 = NZ(MyDataRow("Text3"), "")
-                    newCollRow.MatchCode = NZ(MyDataRow("MatchCode"), "")
-                    newCollRow.AlternativeArtikelNr = NZ(MyDataRow("AlternativeArtikelNr"), "")
-                    newCollRow.Mwst = NZ(MyDataRow("Mwst"), "")
-                    newCollRow.A_RevNummer = NZ(MyDataRow("A_RevNummer"), "")
-                    newCollRow.A_PreisPer = NZ(MyDataRow("A_PreisPer"), 0)
-                    newCollRow.A_Nummer = NZ(MyDataRow("A_Nummer"), 0)
-                    newCollRow.A_MengenEInheit = NZ(MyDataRow("A_MengenEInheit"), "")
-                    newCollRow.A_Bestellen_BeiHkz = NZ(MyDataRow("A_Bestellen_BeiHkz"), "")
-                    newCollRow.A_HauptWarenGruppe = NZ(MyDataRow("A_HauptWarenGruppe"), "")
+                    newCollRow.ArtikelNummer = Basis.Datentypen.UtilString.NZ(MyDataRow("ArtikelNummer"), "")
+                    newCollRow.Text1 = Basis.Datentypen.UtilString.NZ(MyDataRow("Text1"), "")
+                    newCollRow.Text2 = Basis.Datentypen.UtilString.NZ(MyDataRow("Text2"), "")
+                    newCollRow.Text3 = Basis.Datentypen.UtilString.NZ(MyDataRow("Text3"), "")
+                    newCollRow.MatchCode = Basis.Datentypen.UtilString.NZ(MyDataRow("MatchCode"), "")
+                    newCollRow.AlternativeArtikelNr = Basis.Datentypen.UtilString.NZ(MyDataRow("AlternativeArtikelNr"), "")
+                    newCollRow.Mwst = Basis.Datentypen.UtilString.NZ(MyDataRow("Mwst"), "")
+                    newCollRow.A_RevNummer = Basis.Datentypen.UtilString.NZ(MyDataRow("A_RevNummer"), "")
+                    newCollRow.A_PreisPer = Basis.Datentypen.UtilDouble.NZ(MyDataRow("A_PreisPer"), 0)
+                    newCollRow.A_Nummer = Basis.Datentypen.UtilDouble.NZ(MyDataRow("A_Nummer"), 0)
+                    newCollRow.A_MengenEInheit = Basis.Datentypen.UtilString.NZ(MyDataRow("A_MengenEInheit"), "")
+                    newCollRow.A_Bestellen_BeiHkz = Basis.Datentypen.UtilString.NZ(MyDataRow("A_Bestellen_BeiHkz"), "")
+                    newCollRow.A_HauptWarenGruppe = Basis.Datentypen.UtilString.NZ(MyDataRow("A_HauptWarenGruppe"), "")
                     colBestellungen.Add(newCollRow)
 
                 Next
@@ -2049,7 +2048,7 @@ Partial Public Class BestellungAnlegen
                     newCollRow.MengeAusLager = 0
                     ' Same main-warehouse deduction as in the AuffuellArt 3 branch.
                     If LagerBestandDesHauptLagersAbziehen Then
-                        newCollRow.MengeAusLager = NZ(Vorgabewerte.SqlConnector.DLookUp("LagerBestand", "LagerKopf", "Lagernummer=" & Quatero.Artikel.Daten.VorgabenVerwalten.globalVorgaben().Hauptlager & " AND HKZ='" & SqlText(NZ(MyDataRow("HKZ"), "")) & "' AND BestellNr='" & SqlText(NZ(MyDataRow("BestellNr"), "")) & "'"), 0)
+                        newCollRow.MengeAusLager = Basis.Datentypen.UtilDouble.NZ(Vorgabewerte.SqlConnector.DLookUp("LagerBestand", "LagerKopf", "Lagernummer=" & Quatero.Artikel.Suchen.VorgabenVerwalten.globalVorgaben().Hauptlager & " AND HKZ='" & SqlText(Basis.Datentypen.UtilString.NZ(MyDataRow("HKZ"), "")) & "' AND BestellNr='" & SqlText(Basis.Datentypen.UtilString.NZ(MyDataRow("BestellNr"), "")) & "'"), 0)
                         If newCollRow.BestellMenge >= newCollRow.MengeAusLager Then
                             newCollRow.BestellMenge = newCollRow.BestellMenge - newCollRow.MengeAusLager
                         Else
@@ -2058,20 +2057,20 @@ Partial Public Class BestellungAnlegen
 
                         End If
                     End If
-                    newCollRow.ArtikelNummer = NZ(MyDataRow("ArtikelNummer"), "")
-                    newCollRow.Text1 = NZ(MyDataRow("Text1"), "")
-                    newCollRow.Text2 = NZ(MyDataRow("Text2"), "")
-                    newCollRow.Text3 = NZ(MyDataRow("Text3"), "")
-                    newCollRow.MatchCode = NZ(MyDataRow("MatchCode"), "")
-                    newCollRow.AlternativeArtikelNr = NZ(MyDataRow("AlternativeArtikelNr"), "")
-                    newCollRow.A_RevNummer = NZ(MyDataRow("A_RevNummer"), "")
-                    newCollRow.A_PreisPer = NZ(MyDataRow("A_PreisPer"), 0)
-                    newCollRow.A_Nummer = NZ(MyDataRow("A_Nummer"), 0)
-                    newCollRow.A_MengenEInheit = NZ(MyDataRow("A_MengenEInheit"), "")
-                    newCollRow.A_Bestellen_BeiHkz = NZ(MyDataRow("A_Bestellen_BeiHkz"), "")
-                    newCollRow.HKZ = NZ(MyDataRow("HKZ"), "")
-                    newCollRow.BestellNr = NZ(MyDataRow("BestellNr"), "")
-                    newCollRow.A_HauptWarenGruppe = NZ(MyDataRow("HauptWarenGruppe"), "")
+                    newCollRow.ArtikelNummer = Basis.Datentypen.UtilString.NZ(MyDataRow("ArtikelNummer"), "")
+                    newCollRow.Text1 = Basis.Datentypen.UtilString.NZ(MyDataRow("Text1"), "")
+                    newCollRow.Text2 = Basis.Datentypen.UtilString.NZ(MyDataRow("Text2"), "")
+                    newCollRow.Text3 = Basis.Datentypen.UtilString.NZ(MyDataRow("Text3"), "")
+                    newCollRow.MatchCode = Basis.Datentypen.UtilString.NZ(MyDataRow("MatchCode"), "")
+                    newCollRow.AlternativeArtikelNr = Basis.Datentypen.UtilString.NZ(MyDataRow("AlternativeArtikelNr"), "")
+                    newCollRow.A_RevNummer = Basis.Datentypen.UtilString.NZ(MyDataRow("A_RevNummer"), "")
+                    newCollRow.A_PreisPer = Basis.Datentypen.UtilDouble.NZ(MyDataRow("A_PreisPer"), 0)
+                    newCollRow.A_Nummer = Basis.Datentypen.UtilDouble.NZ(MyDataRow("A_Nummer"), 0)
+                    newCollRow.A_MengenEInheit = Basis.Datentypen.UtilString.NZ(MyDataRow("A_MengenEInheit"), "")
+                    newCollRow.A_Bestellen_BeiHkz = Basis.Datentypen.UtilString.NZ(MyDataRow("A_Bestellen_BeiHkz"), "")
+                    newCollRow.HKZ = Basis.Datentypen.UtilString.NZ(MyDataRow("HKZ"), "")
+                    newCollRow.BestellNr = Basis.Datentypen.UtilString.NZ(MyDataRow("BestellNr"), "")
+                    newCollRow.A_HauptWarenGruppe = Basis.Datentypen.UtilString.NZ(MyDataRow("HauptWarenGruppe"), "")
                     colBestellungen.Add(newCollRow)
                 Next
             End If

@@ -432,7 +432,7 @@ Public Class DiverseFunktionen
     ''' </summary>
     Public Shared Sub RefArtikelPrüfen(ByRef ArtikelID As Integer, ByRef HKZ As String, ByRef BestellNr As String)
         'ArtikelID, HKZ und Bestellnummer, in Bezug des hinterlegten Revisionsstandes in die Artikeldatei prüfen
-        If Quatero.Artikel.Daten.VorgabenVerwalten.globalVorgaben.Artikel_LagerEigenenHändlerBuchen Then
+        If Quatero.Artikel.Suchen.VorgabenVerwalten.globalVorgaben.Artikel_LagerEigenenHändlerBuchen Then
             Dim Rev As String
             Rev = Basis.Datentypen.UtilString.NZ(Vorgabewerte.SqlConnector.DLookUp("RevNummer", "Artikel", "Nummer=" & ArtikelID))
             ' An article without a revision number is left as it is.
@@ -440,11 +440,11 @@ Public Class DiverseFunktionen
 
             Dim nuID As Integer
             nuID = Basis.Datentypen.UtilInt.NZ(Vorgabewerte.SqlConnector.DLookUp("Nummer", "Artikel",
-                                                                                  "HKZ='" & SqlText(Basis.Datentypen.UtilString.NZ(Quatero.Artikel.Daten.VorgabenVerwalten.globalVorgaben.Artikel_Eigene_HKZ)) _
+                                                                                  "HKZ='" & SqlText(Basis.Datentypen.UtilString.NZ(Quatero.Artikel.Suchen.VorgabenVerwalten.globalVorgaben.Artikel_Eigene_HKZ)) _
                                                                                   & "' AND RevNummer='" & SqlText(Rev) & "'"))
             If Not Basis.Datentypen.UtilInt.NumLeer(nuID) Then
                 ArtikelID = nuID
-                HKZ = Basis.Datentypen.UtilString.NZ(Quatero.Artikel.Daten.VorgabenVerwalten.globalVorgaben.Artikel_Eigene_HKZ)
+                HKZ = Basis.Datentypen.UtilString.NZ(Quatero.Artikel.Suchen.VorgabenVerwalten.globalVorgaben.Artikel_Eigene_HKZ)
                 BestellNr = Basis.Datentypen.UtilString.NZ(Vorgabewerte.SqlConnector.DLookUp("Bestellnr", "Artikel", "Nummer=" & ArtikelID))
             End If
         End If
@@ -464,7 +464,7 @@ Public Class DiverseFunktionen
         Lager.Hkz = HKZ
         Lager.Bestellnr = BestellNr
         ' Only the main warehouse is read. If the setting is missing, warehouse 0 is used.
-        Lager.LagerNummer = Basis.Datentypen.UtilInt.NZ(Quatero.Artikel.Daten.VorgabenVerwalten.globalVorgaben.Hauptlager, 0)
+        Lager.LagerNummer = Basis.Datentypen.UtilInt.NZ(Quatero.Artikel.Suchen.VorgabenVerwalten.globalVorgaben.Hauptlager, 0)
         LagerMenge = Basis.Datentypen.UtilDouble.NZ(DatenB.GetLagerBestand, 0)
         ' A negative stock level is reported as 0.
         If LagerMenge < 0 Then LagerMenge = 0
@@ -601,7 +601,7 @@ Public Class DiverseFunktionen
             strInfo = "Aktueller Lagerwert: "
             ' Uses the fixed purchase value including markup. FormatCurrency follows the
             ' current culture.
-            lngWert = DatenB.GetLagerWert(Quatero.Lager.Lager_Funktionen.DatenBerechnen.WertAls.ekWertFixMitAufschlag)
+            lngWert = DatenB.GetLagerWert(Quatero.Lager.Lager_Funktionen.DatenBerechnen.WertAls.ArtikelEk)
             strInfo = strInfo & FormatCurrency(lngWert, 2) & vbNewLine & vbNewLine
         End If
         BKopf = New clsDaten_BestellKopf(AuftragNummer)

@@ -18,7 +18,7 @@ Public Class GAEB
 	ReadOnly Property PfadUndDateiName As String
 		Get
 			If IsStringLeer(Dateiname) Then
-				EvrovanWpfMsgBox.Show(vbNullString, , "Es wurde kein Dateiname angegeben", "Dateiname fehlt", "OK")
+				EvrovanWpfMsgBox.Show(vbNullString, Nothing, "Es wurde kein Dateiname angegeben", "Dateiname fehlt", "OK")
 				Return String.Empty
 			End If
 
@@ -62,7 +62,7 @@ Public Class GAEB
 			'Controlcenter: Bestellvorgang noch vorhanden
 			If parent Is Nothing OrElse parent.objKopfDaten Is Nothing OrElse parent.objKopfDaten.AktZeile Is Nothing OrElse
 			   IsStringLeer(parent.objKopfDaten.AktZeile.Nummer) Then
-				EvrovanWpfMsgBox.Show(vbNullString, , "Es wurde kein Bestellvorgang übergeben", "GAEB Erstellung nicht möglich", "OK")
+				EvrovanWpfMsgBox.Show(vbNullString, Nothing, "Es wurde kein Bestellvorgang übergeben", "GAEB Erstellung nicht möglich", "OK")
 				Return False
 			End If
 
@@ -84,7 +84,7 @@ Public Class GAEB
 
 					gaeb = Nothing
 					' This message comes in addition to the OCX's own error box.
-					EvrovanWpfMsgBox.Show(vbNullString, , "Beim Einlesen der GAEB Datei ist ein Fehler aufgetreten.", "GAEB einlesen fehlgeschlagen", "OK")
+					EvrovanWpfMsgBox.Show(vbNullString, Nothing, "Beim Einlesen der GAEB Datei ist ein Fehler aufgetreten.", "GAEB einlesen fehlgeschlagen", "OK")
 
 				Else
 					'GAEB einlesen erfolgreich beendet
@@ -144,14 +144,14 @@ Public Class GAEB
 			Try
 				If parent Is Nothing OrElse parent.objKopfDaten Is Nothing OrElse parent.objKopfDaten.AktZeile Is Nothing OrElse
 				   IsStringLeer(parent.objKopfDaten.AktZeile.Nummer) Then
-					EvrovanWpfMsgBox.Show(vbNullString, , "Es wurde kein Bestellvorgang übergeben", "GAEB Erstellung nicht möglich", "OK")
+					EvrovanWpfMsgBox.Show(vbNullString, Nothing, "Es wurde kein Bestellvorgang übergeben", "GAEB Erstellung nicht möglich", "OK")
 					Return False
 				End If
 
 				'GAEB OCX laden 
 				Dim gaeb As Object = evrovanProjektauftrag.LoadGaebErzeugenOCX()
 				If gaeb Is Nothing Then
-					EvrovanWpfMsgBox.Show(vbNullString, , "Das GAEB OCX konnte nicht geldaden werden", "Fehler - Laden GAEB OCX", "OK")
+					EvrovanWpfMsgBox.Show(vbNullString, Nothing, "Das GAEB OCX konnte nicht geldaden werden", "Fehler - Laden GAEB OCX", "OK")
 					Return False
 				End If
 

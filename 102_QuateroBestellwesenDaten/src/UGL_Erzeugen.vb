@@ -39,7 +39,7 @@ Partial Public Class UGL_Erzeugen
 
     Private Function NeueOnlineNummer() As String
         Dim lNummern As New Quatero.Basis.Nummernkreise
-        lNummern.BelegArt = Basis.Nummernkreise.Beleg.UglOnline
+        lNummern.BelegArt = Basis.Nummernkreise.Beleg.Online
         lNummern.NeueNummer()
         NeueOnlineNummer = lNummern.NeueBelegNummer
     End Function
@@ -253,7 +253,7 @@ Partial Public Class UGL_Erzeugen
                 If (Not UtilString.IsStringLeer(Kopf("LieferDatum"))) Then
                     ' The date is 8 characters, year then month then day, using the same +100
                     ' padding as the file name. An empty delivery date becomes 8 blanks.
-                    Datum = Format("{0, -4}", Year(CDate(Kopf("LieferDatum")))) & Format("{0, -2}", Right(Trim(Str(Month(CDate(Kopf("LieferDatum"))) + 100)), 2)) & Format("{0, -2}", Right(Trim(Str(Day(CDate(Kopf("LieferDatum"))) + 100)), 2))
+                    Datum = Format("{0, -4}", Year(CDate(Kopf("LieferDatum")))) & Format("{0, -2}", Right(Trim(Str(Month(CDate(Kopf("LieferDatum"))) + 100)), 2)) & Format("{0, -2}", Right(Trim(Str(DateAndTime.Day(CDate(Kopf("LieferDatum"))) + 100)), 2))
                 Else
                     Datum = Space(8)
                 End If

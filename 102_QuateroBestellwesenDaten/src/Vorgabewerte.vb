@@ -107,7 +107,7 @@ Public Class Vorgabewerte
             ' An empty path is replaced by the Upload folder under the application path, and that
             ' replacement is kept in the field. The value also goes through
             ' MakeDirNameWithBackSlash on every read, including values that were set explicitly.
-            If IsStringLeer(m_UGLPfad_Upload) Then m_UGLPfad_Upload = MakeDirNameWithBackSlash(ProgPfad.AnwendungsPfad) & "Upload"
+            If IsStringLeer(m_UGLPfad_Upload) Then m_UGLPfad_Upload = MakeDirNameWithBackSlash(App.ProgPfad.AnwendungsPfad) & "Upload"
             Return MakeDirNameWithBackSlash(m_UGLPfad_Upload)
         End Get
         Set(value As String)
@@ -1051,7 +1051,7 @@ Public Class Vorgabewerte
         Try
             BeimLesen = True
             ' ProgInit runs before any value is read.
-            ProgInit()
+            DiverseFunktionen.ProgInit()
 
             BestellVorgang_Projekt = VorgabeBool.GetVorgabewert("BestellVorgang_Projektbezogen", False)
             Bestellwesen_TestModus = VorgabeBool.GetVorgabewert("Bestellwesen_TestModus", False)

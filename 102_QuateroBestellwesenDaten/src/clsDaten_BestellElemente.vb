@@ -123,7 +123,7 @@ Public Class clsDaten_BestellElemente
          Return objVorgängeRow
 
       Catch ex As Exception
-         EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.OkOnly)
+         EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.ButtonOKOnly)
          Return Nothing
       End Try
    End Function

@@ -111,6 +111,12 @@ Public Class clsDaten_BestellElementeAuswahl
     Private objCol As ObservableCollection(Of clsDaten_BestellElementeAuswahl_Row)
     Private dt As BestellElementeAuswahl.BestellElementeAuswahlDataTable
 
+    Public ReadOnly Property Rows As ObservableCollection(Of clsDaten_BestellElementeAuswahl_Row)
+        Get
+            Return objCol
+        End Get
+    End Property
+
     Private m_objBestellElementeAuswahlTMP As clsDaten_BestellElementeAuswahlTMP
     Private BeimSpeichern As Boolean
 
@@ -321,11 +327,11 @@ Public Class clsDaten_BestellElementeAuswahl
                     Dim objbuch As New Lager.Buchen(True)
                     objbuch.BuchMenge = Zeile.LagerMenge * -1
                     objbuch.VerkaufAddieren = True
-                    objbuch.BuchungsArt = Lager.Buchen.BuchArt.AV
+                    objbuch.BuchungsArt = Lager.Buchen.BuchArt.Abgang
                     objbuch.HKZ = Zeile.HKZ
                     objbuch.BestellNr = Zeile.BestellNummer
                     objbuch.ArtikelID = Zeile.ArtikelIdent
-                    objbuch.Lager = Quatero.Artikel.Daten.VorgabenVerwalten.globalVorgaben.Hauptlager
+                    objbuch.Lager = Quatero.Artikel.Suchen.VorgabenVerwalten.globalVorgaben.Hauptlager
                     objbuch.Kommission = "Bestellung Abbruch: "
                     objbuch.AbgangsOrt = "Bestellung"
                     objbuch.Buchen(False)
@@ -365,7 +371,7 @@ Public Class clsDaten_BestellElementeAuswahl
 ", BestellElementeAuswahl.OK, BestellElementeAuswahl.LagerMenge, LagerKopf.Lagernummer" & _
 ", LagerKopf.[Lagerfach Nr], BestellElementeAuswahl.ProgID" & vbCrLf & _
 "                            From BestellElementeAuswahl LEFT Join LagerKopf On BestellElementeAuswahl.ArtikelIdent = LagerKopf.ArtikelIdent " & vbCrLf & _
-"                            Where(((BestellElementeAuswahl.LagerMenge) > 0) And ((LagerKopf.Lagernummer) = " & Quatero.Artikel.Daten.VorgabenVerwalten.globalVorgaben.Hauptlager & ") And ((BestellElementeAuswahl.ProgID) = " & VorgabenVerwalten.globalVorgaben.ProgID & "));"
+"                            Where(((BestellElementeAuswahl.LagerMenge) > 0) And ((LagerKopf.Lagernummer) = " & Quatero.Artikel.Suchen.VorgabenVerwalten.globalVorgaben.Hauptlager & ") And ((BestellElementeAuswahl.ProgID) = " & VorgabenVerwalten.globalVorgaben.ProgID & "));"
         Return Vorgabewerte.SqlConnector.GetData(s)
     End Function
     ''' <summary>

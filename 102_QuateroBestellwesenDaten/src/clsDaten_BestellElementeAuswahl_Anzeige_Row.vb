@@ -28,22 +28,22 @@ Public Class clsDaten_BestellElementeAuswahl_Anzeige_Row
     End Property
 
     ''' <summary>
-    ''' Negative amounts are booked as BuchArt.Rechnung with a fixed correction text. Positive ones
-    ''' are booked as Inventur, tagged with the order number. Both go to the main store.
+    ''' Negative amounts are booked back (BuchArt.Abgang with the negative amount) with a fixed correction text. Positive ones
+    ''' are booked as BuchArt.Abgang, tagged with the order number. Both go to the main store.
     ''' </summary>
     Private Sub LagerEntnahmeKorretur()
         Dim objLager As New Quatero.Lager.Buchen(True)
         objLager.BuchMenge = DifferenzMengeBuchen
         objLager.VerkaufAddieren = True
         If DifferenzMengeBuchen < 0 Then
-            objLager.BuchungsArt = Quatero.Lager.Buchen.BuchArt.Rechnung
+            objLager.BuchungsArt = Quatero.Lager.Buchen.BuchArt.Abgang
         Else
-            objLager.BuchungsArt = Quatero.Lager.Buchen.BuchArt.Inventur
+            objLager.BuchungsArt = Quatero.Lager.Buchen.BuchArt.Abgang
         End If
         objLager.HKZ = HKZ
         objLager.BestellNr = BestellNummer
         objLager.ArtikelID = ArtikelIdent
-        objLager.Lager = VorgabenVerwalten.globalVorgaben.Hauptlager
+        objLager.Lager = Quatero.Artikel.Suchen.VorgabenVerwalten.globalVorgaben.Hauptlager
         If DifferenzMengeBuchen < 0 Then
             objLager.Kommission = "Bestellung Korrektur "
         Else

@@ -48,7 +48,7 @@ Public Class clsDaten_BestellElementeAuswahl_Preise_Verarbeiten_Row
             Return ""
         End Get
         Set(ByVal value As String)
-            SqlConnector.RunSql("Update BestellElementeAuswahl Set HKZ='" & SqlText(UtilString.NZ(value)) & "' WHERE ProgId='" & globalVorgaben.ProgID & "' AND Sort='" & SqlText(Row.Sort) & "'")
+            Vorgabewerte.SqlConnector.RunSql("Update BestellElementeAuswahl Set HKZ='" & SqlText(UtilString.NZ(value)) & "' WHERE ProgId='" & globalVorgaben.ProgID & "' AND Sort='" & SqlText(Row.Sort) & "'")
         End Set
     End Property
     Public Property Auswahl_BestellNummer As String
@@ -59,7 +59,7 @@ Public Class clsDaten_BestellElementeAuswahl_Preise_Verarbeiten_Row
             Return ""
         End Get
         Set(ByVal value As String)
-            SqlConnector.RunSql("Update BestellElementeAuswahl Set BestellNummer='" & SqlText(UtilString.NZ(value)) & "' WHERE ProgId='" & globalVorgaben.ProgID & "' AND Sort='" & SqlText(Row.Sort) & "'")
+            Vorgabewerte.SqlConnector.RunSql("Update BestellElementeAuswahl Set BestellNummer='" & SqlText(UtilString.NZ(value)) & "' WHERE ProgId='" & globalVorgaben.ProgID & "' AND Sort='" & SqlText(Row.Sort) & "'")
         End Set
     End Property
     Public Property Auswahl_LagerMenge As Double
@@ -72,7 +72,7 @@ Public Class clsDaten_BestellElementeAuswahl_Preise_Verarbeiten_Row
         Set(ByVal value As Double)
             ' CStr formats by the current culture (1.5 becomes "1,5" under de-DE). The text passes
             ' through ReplaceKomma before it goes into the SQL.
-            SqlConnector.RunSql("Update BestellElementeAuswahl Set LagerMenge=" & ReplaceKomma(CStr(value)) & " WHERE ProgId='" & globalVorgaben.ProgID & "' AND Sort='" & SqlText(Row.Sort) & "'")
+            Vorgabewerte.SqlConnector.RunSql("Update BestellElementeAuswahl Set LagerMenge=" & ReplaceKomma(CStr(value)) & " WHERE ProgId='" & globalVorgaben.ProgID & "' AND Sort='" & SqlText(Row.Sort) & "'")
         End Set
     End Property
     Public Property Auswahl_EK As Double
@@ -83,7 +83,7 @@ Public Class clsDaten_BestellElementeAuswahl_Preise_Verarbeiten_Row
             Return 0
         End Get
         Set(ByVal value As Double)
-            SqlConnector.RunSql("Update BestellElementeAuswahl Set EK=" & ReplaceKomma(CStr(value)) & " WHERE ProgId='" & globalVorgaben.ProgID & "' AND Sort='" & SqlText(Row.Sort) & "'")
+            Vorgabewerte.SqlConnector.RunSql("Update BestellElementeAuswahl Set EK=" & ReplaceKomma(CStr(value)) & " WHERE ProgId='" & globalVorgaben.ProgID & "' AND Sort='" & SqlText(Row.Sort) & "'")
         End Set
     End Property
     Public Property Auswahl_Vk1 As Double
@@ -94,7 +94,7 @@ Public Class clsDaten_BestellElementeAuswahl_Preise_Verarbeiten_Row
             Return 0
         End Get
         Set(ByVal value As Double)
-            SqlConnector.RunSql("Update BestellElementeAuswahl Set Vk1=" & ReplaceKomma(CStr(value)) & " WHERE ProgId='" & globalVorgaben.ProgID & "' AND Sort='" & SqlText(Row.Sort) & "'")
+            Vorgabewerte.SqlConnector.RunSql("Update BestellElementeAuswahl Set Vk1=" & ReplaceKomma(CStr(value)) & " WHERE ProgId='" & globalVorgaben.ProgID & "' AND Sort='" & SqlText(Row.Sort) & "'")
         End Set
     End Property
     Public Property Auswahl_Vk2 As Double
@@ -105,7 +105,7 @@ Public Class clsDaten_BestellElementeAuswahl_Preise_Verarbeiten_Row
             Return 0
         End Get
         Set(ByVal value As Double)
-            SqlConnector.RunSql("Update BestellElementeAuswahl Set Vk2=" & ReplaceKomma(CStr(value)) & " WHERE ProgId='" & globalVorgaben.ProgID & "' AND Sort='" & SqlText(Row.Sort) & "'")
+            Vorgabewerte.SqlConnector.RunSql("Update BestellElementeAuswahl Set Vk2=" & ReplaceKomma(CStr(value)) & " WHERE ProgId='" & globalVorgaben.ProgID & "' AND Sort='" & SqlText(Row.Sort) & "'")
         End Set
     End Property
     Public Property Auswahl_Rabatt As Double
@@ -116,7 +116,7 @@ Public Class clsDaten_BestellElementeAuswahl_Preise_Verarbeiten_Row
             Return 0
         End Get
         Set(ByVal value As Double)
-            SqlConnector.RunSql("Update BestellElementeAuswahl Set Rabatt=" & ReplaceKomma(CStr(value)) & " WHERE ProgId='" & globalVorgaben.ProgID & "' AND Sort='" & SqlText(Row.Sort) & "'")
+            Vorgabewerte.SqlConnector.RunSql("Update BestellElementeAuswahl Set Rabatt=" & ReplaceKomma(CStr(value)) & " WHERE ProgId='" & globalVorgaben.ProgID & "' AND Sort='" & SqlText(Row.Sort) & "'")
         End Set
     End Property
 
@@ -129,7 +129,7 @@ Public Class clsDaten_BestellElementeAuswahl_Preise_Verarbeiten_Row
             Return False
         End Get
         Set(ByVal value As Boolean)
-            SqlConnector.RunSql("Update BestellElementeAuswahl Set Bestellen=" & UtilDouble.NZ(value) & " WHERE ProgId='" & globalVorgaben.ProgID & "' AND Sort='" & SqlText(Row.Sort) & "'")
+            Vorgabewerte.SqlConnector.RunSql("Update BestellElementeAuswahl Set Bestellen=" & UtilDouble.NZ(value) & " WHERE ProgId='" & globalVorgaben.ProgID & "' AND Sort='" & SqlText(Row.Sort) & "'")
         End Set
     End Property
     Public Property Auswahl_LangText As String
@@ -140,7 +140,7 @@ Public Class clsDaten_BestellElementeAuswahl_Preise_Verarbeiten_Row
             Return ""
         End Get
         Set(ByVal value As String)
-            SqlConnector.RunSql("Update BestellElementeAuswahl Set LangText='" & SqlText(UtilString.NZ(value)) & "' WHERE ProgId='" & globalVorgaben.ProgID & "' AND Sort='" & SqlText(Row.Sort) & "'")
+            Vorgabewerte.SqlConnector.RunSql("Update BestellElementeAuswahl Set LangText='" & SqlText(UtilString.NZ(value)) & "' WHERE ProgId='" & globalVorgaben.ProgID & "' AND Sort='" & SqlText(Row.Sort) & "'")
         End Set
     End Property
 
@@ -158,7 +158,7 @@ Public Class clsDaten_BestellElementeAuswahl_Preise_Verarbeiten_Row
         If (Row IsNot Nothing AndAlso IsStringLeer(Row.Sort) = False) Then
             ' Only the first matching record is read through dt.Rows(0), while each setter updates
             ' every record with this ProgId and Sort.
-            dt = SqlConnector.GetData("Select HKZ, BestellNummer, EK,VK1,VK2,Rabatt, ProjektEKVerwenden, Ek,Bestellen,LangText, Lagermenge From BestellElementeAuswahl WHERE ProgId='" & globalVorgaben.ProgID & "' AND Sort='" & SqlText(Row.Sort) & "'")
+            dt = Vorgabewerte.SqlConnector.GetData("Select HKZ, BestellNummer, EK,VK1,VK2,Rabatt, ProjektEKVerwenden, Ek,Bestellen,LangText, Lagermenge From BestellElementeAuswahl WHERE ProgId='" & globalVorgaben.ProgID & "' AND Sort='" & SqlText(Row.Sort) & "'")
         End If
     End Sub
 

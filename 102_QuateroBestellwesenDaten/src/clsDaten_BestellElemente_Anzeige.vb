@@ -484,7 +484,7 @@ Partial Public Class clsDaten_BestellElemente_Anzeige
 			End If
 			AddArtikel = True
 		Catch ex As Exception
-			EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.OkOnly)
+			EvrovanMsgBox.Show(ex.ToString, EvrovanMsgBoxStyle.ButtonOKOnly)
 			AddArtikel = False
 		End Try
 
@@ -579,7 +579,7 @@ Partial Public Class clsDaten_BestellElemente_Anzeige
 			' ----------------- 
 			' - Lesend positionieren BestellenUGS_Aktiv
 			' ----------------
-			objArtikelDaten.LeseArt = Artikel.Daten.Datenhandling_Tools.LeseArt.BestellenUGS
+			objArtikelDaten.LeseArt = Artikel.Daten.Datenhandling_Tools.LeseArt.Erster
 			' The first Lesen positions on the first queued record. The loop then switches to
 			' reading the next one. Do...Loop While fills the first record before the next
 			' read.
@@ -587,7 +587,7 @@ Partial Public Class clsDaten_BestellElemente_Anzeige
 				' ---------------- 
 				'- kompletten BestellUGS-Stapel durchlaufen und nur Satz auf satz an aufrufer abgeben
 				' ----------------
-				objArtikelDaten.LeseArt = Artikel.Daten.Datenhandling_Tools.LeseArt.BestellenUGS_Naechster
+				objArtikelDaten.LeseArt = Artikel.Daten.Datenhandling_Tools.LeseArt.Naechster
 
 
 				' While BeimEinfügen is True, ItemsCollectionChanged ignores the rows added
@@ -645,7 +645,7 @@ Partial Public Class clsDaten_BestellElemente_Anzeige
 	''' reloading the list deletes nothing.
 	''' </summary>
 	Private Sub ItemsCollectionChanged(sender As Object, e As Specialized.NotifyCollectionChangedEventArgs)
-		Diagnostics.Debug.Print("ItemsCollectionChanged")
+		System.Diagnostics.Debug.Print("ItemsCollectionChanged")
 		If e.NewItems IsNot Nothing AndAlso e.NewItems.Count = 1 AndAlso Not BeimEinfügen Then
 			Dim item As clsDaten_BestellElemente_Anzeige_Row = TryCast(e.NewItems(0), clsDaten_BestellElemente_Anzeige_Row)
 			If item IsNot Nothing Then

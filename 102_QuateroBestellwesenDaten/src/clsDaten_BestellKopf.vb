@@ -79,7 +79,7 @@ Public Class clsDaten_BestellKopf
 
     Private Sub NummernkreiseSchreiben(ByVal VorgangsNummer As String)
         Dim objNr As New Nummernkreise
-        objNr.NummerManuellEintragen(VorgangsNummer, Nummernkreise.Beleg.Bestellung)
+        objNr.NummerManuellEintragen(VorgangsNummer, Nummernkreise.Beleg.BestellungVorgang)
     End Sub
 
     Public Function Get_NeueVorgangsNummer_Lager() As String
@@ -174,7 +174,7 @@ Public Class clsDaten_BestellKopf
 
     Public Function Get_NeueVorgangsNummer_Nummernkreise() As String
         Dim objNr As New Nummernkreise
-        objNr.BelegArt = Nummernkreise.Beleg.Bestellung
+        objNr.BelegArt = Nummernkreise.Beleg.BestellungVorgang
         Return objNr.NeueNummer
     End Function
 
@@ -339,13 +339,13 @@ Public Class clsDaten_BestellKopf
 
     Public Sub GesamtBestellBetragInAktZeileSetzen()
         Try
-            Dim tblK As DataTable = SqlConnector.GetData("SELECT * FROM BestellKopf WHERE Nummer='" & SqlText(AktZeile.Nummer) & "'")
+            Dim tblK As DataTable = Vorgabewerte.SqlConnector.GetData("SELECT * FROM BestellKopf WHERE Nummer='" & SqlText(AktZeile.Nummer) & "'")
             ' GesamtBetrag is not reset per header row, so the amount written adds up all
             ' matched header rows.
             Dim GesamtBetrag As Double = 0
             For Each RowK As DataRow In tblK.Rows
                 ' Only lines marked for ordering count toward the total.
-                Dim tblE As DataTable = SqlConnector.GetData("SELECT * FROM BestellElemente WHERE Bestellen <> 0 AND KopfNummer='" & SqlText(RowK.Item("Nummer")) & "' Order BY LaufendeNummer")
+                Dim tblE As DataTable = Vorgabewerte.SqlConnector.GetData("SELECT * FROM BestellElemente WHERE Bestellen <> 0 AND KopfNummer='" & SqlText(RowK.Item("Nummer")) & "' Order BY LaufendeNummer")
                 Dim dblPreis As Double
                 Dim dblMenge As Double
                 For Each RowE As DataRow In tblE.Rows
@@ -384,15 +384,15 @@ Public Class clsDaten_BestellKopf
 
     Private Sub ZugehörigeBestellungenLöschen(BestellInfo As String)
 
-        Dim tbl As DataTable = SqlConnector.GetData("SELECT Nummer, BestellInfo FROM BestellKopf WHERE BestellInfo ='" & SqlText(BestellInfo) & "'")
+        Dim tbl As DataTable = Vorgabewerte.SqlConnector.GetData("SELECT Nummer, BestellInfo FROM BestellKopf WHERE BestellInfo ='" & SqlText(BestellInfo) & "'")
         Dim objLöschen As New clsDaten_BestellElemente
         For Each tblRow As DataRow In tbl.Rows
-            ProgLog.Anlegen(ProgLog.EvrovanModul.Bestellwesen, "Bestellung löschen:" & tblRow.Item("Nummer"), Basis.ProgLog.Wichtigkeit.Normal)
+            ProgLog.Anlegen(ProgLog.EvrovanModul.Bestellwesen, "Bestellung löschen:" & tblRow.Item("Nummer"), Basis.ProgLog.Wichtigkeit.unkritisch)
             objLöschen.KopfNummer = tblRow.Item("Nummer")
             objLöschen.Löschen_AlleElemente()
-            SqlConnector.RunSql("DELETE FROM BestellWarenEin WHERE KopfNummer ='" & SqlText(tblRow.Item("Nummer")) & "'")
-            SqlConnector.RunSql("DELETE FROM BestellKopf WHERE Nummer ='" & SqlText(tblRow.Item("Nummer")) & "'")
-            SqlConnector.RunSql("DELETE FROM Bestellwesen_OÜ_Link WHERE KopfNummer ='" & SqlText(tblRow.Item("Nummer")) & "'")
+            Vorgabewerte.SqlConnector.RunSql("DELETE FROM BestellWarenEin WHERE KopfNummer ='" & SqlText(tblRow.Item("Nummer")) & "'")
+            Vorgabewerte.SqlConnector.RunSql("DELETE FROM BestellKopf WHERE Nummer ='" & SqlText(tblRow.Item("Nummer")) & "'")
+            Vorgabewerte.SqlConnector.RunSql("DELETE FROM Bestellwesen_OÜ_Link WHERE KopfNummer ='" & SqlText(tblRow.Item("Nummer")) & "'")
         Next
     End Sub
 
@@ -411,7 +411,7 @@ Public Class clsDaten_BestellKopf
         End If
 
         ' The range is inclusive on both ends and compares the numbers as text.
-        Dim tbl As DataTable = SqlConnector.GetData("SELECT Nummer, BestellInfo FROM BestellKopf WHERE Nummer >='" & SqlText(Von) & "' AND Nummer <='" & SqlText(Bis) & "'")
+        Dim tbl As DataTable = Vorgabewerte.SqlConnector.GetData("SELECT Nummer, BestellInfo FROM BestellKopf WHERE Nummer >='" & SqlText(Von) & "' AND Nummer <='" & SqlText(Bis) & "'")
         Dim objLöschen As New clsDaten_BestellElemente
         For Each tblRow As DataRow In tbl.Rows
             ' A BestellInfo of "FREI" in any case, or an empty one, never groups orders, so
@@ -421,12 +421,12 @@ Public Class clsDaten_BestellKopf
             If ZugehoerigeLoeschen AndAlso (UtilString.NZ(tblRow.Item("Bestellinfo")).ToUpper <> "FREI" AndAlso UtilString.NZ(tblRow.Item("Bestellinfo")) <> "") Then
                 ZugehörigeBestellungenLöschen(tblRow.Item("Bestellinfo"))
             Else
-                ProgLog.Anlegen(ProgLog.EvrovanModul.Bestellwesen, "Bestellung löschen:" & tblRow.Item("Nummer"), Basis.ProgLog.Wichtigkeit.Normal)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.Bestellwesen, "Bestellung löschen:" & tblRow.Item("Nummer"), Basis.ProgLog.Wichtigkeit.unkritisch)
                 objLöschen.KopfNummer = tblRow.Item("Nummer")
                 objLöschen.Löschen_AlleElemente()
-                SqlConnector.RunSql("DELETE FROM BestellWarenEin WHERE KopfNummer ='" & SqlText(tblRow.Item("Nummer")) & "'")
-                SqlConnector.RunSql("DELETE FROM BestellKopf WHERE Nummer ='" & SqlText(tblRow.Item("Nummer")) & "'")
-                SqlConnector.RunSql("DELETE FROM Bestellwesen_OÜ_Link WHERE KopfNummer ='" & SqlText(tblRow.Item("Nummer")) & "'")
+                Vorgabewerte.SqlConnector.RunSql("DELETE FROM BestellWarenEin WHERE KopfNummer ='" & SqlText(tblRow.Item("Nummer")) & "'")
+                Vorgabewerte.SqlConnector.RunSql("DELETE FROM BestellKopf WHERE Nummer ='" & SqlText(tblRow.Item("Nummer")) & "'")
+                Vorgabewerte.SqlConnector.RunSql("DELETE FROM Bestellwesen_OÜ_Link WHERE KopfNummer ='" & SqlText(tblRow.Item("Nummer")) & "'")
 
             End If
 
@@ -462,9 +462,9 @@ Public Class clsDaten_BestellKopf
             WarenkorbID = 0
 
             Try
-                tblK = SqlConnector.GetData("SELECT * From BestellKopf WHERE Nummer='" & SqlText(KopfNummer) & "'")
+                tblK = Vorgabewerte.SqlConnector.GetData("SELECT * From BestellKopf WHERE Nummer='" & SqlText(KopfNummer) & "'")
 
-                tblD = SqlConnector.GetData("SELECT * From BestellElemente WHERE KopfNummer='" & SqlText(KopfNummer) & "' Order By LaufendeNummer")
+                tblD = Vorgabewerte.SqlConnector.GetData("SELECT * From BestellElemente WHERE KopfNummer='" & SqlText(KopfNummer) & "' Order By LaufendeNummer")
                 Bestellung_EvrovanWarenkorbErzeugen = True
                 If Not tblK Is Nothing AndAlso tblK.Rows.Count > 0 AndAlso Not tblD Is Nothing Then
                     ' KopfSchreiben must run first, because it sets the WarenkorbID property
@@ -597,7 +597,7 @@ Public Class clsDaten_BestellKopf
                 End If
                 ' Reads back the ID of the header just written as the highest WarenkorbID
                 ' stored for this order number.
-                WarenkorbID = SqlConnector.DMax("WarenkorbID", "Warenkorb_kopf", "Vorgangnr='" & SqlText(BestellKopfRow.Item("Nummer")) & "'")
+                WarenkorbID = Vorgabewerte.SqlConnector.DMax("WarenkorbID", "Warenkorb_kopf", "Vorgangnr='" & SqlText(BestellKopfRow.Item("Nummer")) & "'")
             Catch ex As Exception
                 KopfSchreiben = False
                 MsgBox("Kopf Schreiben:" & ex.ToString)
@@ -619,7 +619,7 @@ Public Class clsDaten_BestellKopf
             Dim KopfNummer As String
             ' This local shadows the KopfNummer field. The order is taken from the basket
             ' header, not from the constructor.
-            KopfNummer = SqlConnector.DLookUp("VorgangNr", "Warenkorb_Kopf", "WarenkorbID=" & WarenkorbID)
+            KopfNummer = Vorgabewerte.SqlConnector.DLookUp("VorgangNr", "Warenkorb_Kopf", "WarenkorbID=" & WarenkorbID)
 
             Dim ObjBestElementeAnzeige As clsDaten_BestellElemente_Anzeige
             ' Passing sourceElemente makes the changes land in the caller's instance instead
@@ -632,8 +632,8 @@ Public Class clsDaten_BestellKopf
             End If
 
 
-            Dim HKZ As String = SqlConnector.DLookUp("EmpfängerHKZ", "Warenkorb_Kopf", "WarenkorbID=" & WarenkorbID)
-            tblE = SqlConnector.GetData("SELECT PosReferenznummer From Warenkorb_Details WHERE WarenkorbID=" & WarenkorbID & " AND Richtung='E' AND PosLöschen<>0")
+            Dim HKZ As String = Vorgabewerte.SqlConnector.DLookUp("EmpfängerHKZ", "Warenkorb_Kopf", "WarenkorbID=" & WarenkorbID)
+            tblE = Vorgabewerte.SqlConnector.GetData("SELECT PosReferenznummer From Warenkorb_Details WHERE WarenkorbID=" & WarenkorbID & " AND Richtung='E' AND PosLöschen<>0")
             For Each row As DataRow In tblE.Rows
                 ' Val reads the leading digits of the reference, and text without them becomes
                 ' 0.
@@ -647,9 +647,9 @@ Public Class clsDaten_BestellKopf
             ' BestStatus is used only as a flag. A non-empty value means the basket came back
             ' as an order, and every updated line is then marked Bestellt.
             Dim BestStatus As String = ""
-            tblE = SqlConnector.GetData("SELECT PreisBasis, Kurztext,BestellNummer,Einheit, Menge, NettoPreis,PosReferenznummer From Warenkorb_Details WHERE WarenkorbID=" & WarenkorbID & " AND Richtung='E' AND gewaehlt<>0  AND (isnull(PosReferenznummer,'')<>'')")
+            tblE = Vorgabewerte.SqlConnector.GetData("SELECT PreisBasis, Kurztext,BestellNummer,Einheit, Menge, NettoPreis,PosReferenznummer From Warenkorb_Details WHERE WarenkorbID=" & WarenkorbID & " AND Richtung='E' AND gewaehlt<>0  AND (isnull(PosReferenznummer,'')<>'')")
             If tblE.Rows.Count > 0 Then
-                If UtilString.NZ(SqlConnector.DLookUp("RueckgabeKennzeichen", "Warenkorb_Kopf", "WarenkorbID=" & WarenkorbID), "") = "Bestellung" Then
+                If UtilString.NZ(Vorgabewerte.SqlConnector.DLookUp("RueckgabeKennzeichen", "Warenkorb_Kopf", "WarenkorbID=" & WarenkorbID), "") = "Bestellung" Then
                     BestStatus = "Bestellt = -1, "
                 Else
                     BestStatus = ""
@@ -711,17 +711,17 @@ Public Class clsDaten_BestellKopf
                 Next
             End If
             tblE = Nothing
-            tblE_Einheit = SqlConnector.GetData("Select Top 1 * FROm BestellElemente WHERE KopfNummer='" & SqlText(KopfNummer) & "'")
+            tblE_Einheit = Vorgabewerte.SqlConnector.GetData("Select Top 1 * FROm BestellElemente WHERE KopfNummer='" & SqlText(KopfNummer) & "'")
 
 
             ' Lines without a reference are new positions from the supplier. They are added as
             ' articles marked "AP".
-            tblE = SqlConnector.GetData("SELECT * From Warenkorb_Details WHERE WarenkorbID=" & WarenkorbID & " AND Richtung='E' AND (PosReferenznummer IS Null OR isnull(PosReferenznummer,'')='')")
+            tblE = Vorgabewerte.SqlConnector.GetData("SELECT * From Warenkorb_Details WHERE WarenkorbID=" & WarenkorbID & " AND Richtung='E' AND (PosReferenznummer IS Null OR isnull(PosReferenznummer,'')='')")
             Dim bestellt As Boolean = False
             If tblE.Rows.Count > 0 Then
                 '''   Paket Auftrag
 
-                If UtilString.NZ(SqlConnector.DLookUp("RueckgabeKennzeichen", "Warenkorb_Kopf", "WarenkorbID=" & WarenkorbID), "") = "Bestellung" Then
+                If UtilString.NZ(Vorgabewerte.SqlConnector.DLookUp("RueckgabeKennzeichen", "Warenkorb_Kopf", "WarenkorbID=" & WarenkorbID), "") = "Bestellung" Then
                     bestellt = True
                 End If
                 For Each Row As DataRow In tblE.Rows

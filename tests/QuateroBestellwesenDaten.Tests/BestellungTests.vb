@@ -1,0 +1,83 @@
+Imports Quatero.Bestellwesen.Daten
+Imports Xunit
+
+''' <summary>
+''' Orders of goods on the SQL Server stand-in, through the part's data classes: a head stored
+''' through its collection, its lines, and the numbers of the orders made for a project.
+''' BestellungAnlegen, which joins them for the order screen, shows WPF message boxes in the
+''' same methods, which Mono can't load.
+''' </summary>
+Public Class BestellungTests
+    Implements IClassFixture(Of ServerFixture)
+
+    Public Sub New(server As ServerFixture)
+    End Sub
+
+    ''' <summary>A new order head as BestellungAnlegen makes it: loaded (none yet), then added to the collection, which stores it.</summary>
+    Private Shared Function NeuerKopf(Nummer As String, HKZ As String, BestellInfo As String, Optional KommissionsNr As String = "") As clsDaten_BestellKopf
+        Dim kopf As New clsDaten_BestellKopf With {.Nummer = Nummer}
+        Assert.False(kopf.Nachlesen())
+        kopf.NeuerVorgang()
+        With kopf.Rows(0)
+            .HKZ = HKZ
+            .BestellInfo = BestellInfo
+            .KommissionsNr = KommissionsNr
+            .Speichern()
+        End With
+        Return kopf
+    End Function
+
+    <Fact>
+    Public Sub EineBestellungMitIhrenPositionenWirdAngelegt()
+        Dim kopf As New clsDaten_BestellKopf
+        Dim nummer = kopf.Get_NeueVorgangsNummer_Lager()
+        Assert.Equal("Lager_0001", nummer)
+        NeuerKopf(nummer, "GH1", "Lager")
+
+        Dim elemente As New clsDaten_BestellElemente With {.KopfNummer = nummer}
+        For Each artikel In {"4711", "4712"}
+            elemente.Neu()
+            With elemente.Rows(0)
+                .HKZ = "GH1"
+                .BestellNummer = artikel
+                .Stueck = 3
+                .Ek = 2.5
+                .Speichern()
+            End With
+        Next
+
+        ' The next stock order counts on; the head and its two lines read back in their order.
+        Assert.Equal("Lager_0002", kopf.Get_NeueVorgangsNummer_Lager())
+        kopf.Nummer = nummer
+        Assert.True(kopf.Nachlesen())
+        Assert.Equal({"GH1", "Lager"}, {kopf.Rows(0).HKZ, kopf.Rows(0).BestellInfo})
+        Dim gelesen As New clsDaten_BestellElemente With {.KopfNummer = nummer}
+        gelesen.Get_Bestellungen_Elemente()
+        Assert.Equal({1, 2}, gelesen.Rows.Select(Function(r) r.LaufendeNummer))
+        Assert.Equal({"4711", "4712"}, gelesen.Rows.Select(Function(r) r.BestellNummer))
+        Assert.Equal({3.0, 2.5}, {gelesen.Rows(1).Stueck, gelesen.Rows(1).Ek})
+
+        gelesen.LaufendeNummer = 1
+        gelesen.Löschen()
+        gelesen.Get_Bestellungen_Elemente()
+        Assert.Equal("4712", gelesen.Rows.Single().BestellNummer)
+    End Sub
+
+    <Fact>
+    Public Sub DieBestellungenEinesProjektsZaehlenUnterSeinerNummerWeiter()
+        Dim kopf As New clsDaten_BestellKopf
+        Dim kommission As String = Nothing
+        Assert.Equal("P700000001", kopf.Get_NeueVorgangsNummer_Projekt("P7", kommission))
+        Assert.Equal("", kommission)
+        NeuerKopf("P700000001", "GH1", "AB P7", "Halle 3")
+        ' An order of project P70 shares the first characters but not the project.
+        NeuerKopf("P700000005", "GH1", "AB P70")
+
+        Assert.Equal("P700000002", kopf.Get_NeueVorgangsNummer_Projekt("P7", kommission))
+        Assert.Equal("Halle 3", kommission)
+        kopf.Nummer = "P7"
+        Assert.True(kopf.BestellungenEinesAuftrags(Vorgabewerte.eDatenQuelle.Projekt))
+        Assert.Equal("P700000001", kopf.Rows.Single().Nummer)
+    End Sub
+
+End Class
