@@ -100,7 +100,7 @@ Partial Class AdrDSGVO
         Me.btnNurPruefung.Location = New System.Drawing.Point(592, 434)
         Me.btnNurPruefung.Name = "btnNurPruefung"
         Me.btnNurPruefung.Size = New System.Drawing.Size(219, 32)
-        Me.btnNurPruefung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Default
+        Me.btnNurPruefung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnNurPruefung.EvrovanClickOnEnter = False
         Me.btnNurPruefung.EvrovanImageKey = "Hilfe"
         Me.btnNurPruefung.TabIndex = 58
@@ -132,7 +132,7 @@ Partial Class AdrDSGVO
         Me.tbxDatumSystem.EvrovanDataBoundProzentBox = False
         Me.tbxDatumSystem.EvrovanFormatEnabled = False
         Me.tbxDatumSystem.EvrovanFormatString = "#,##0.00"
-        Me.tbxDatumSystem.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Integer
+        Me.tbxDatumSystem.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxDatumSystem.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxDatumSystem.EvrovanOnFocusTextSelected = False
         Me.tbxDatumSystem.EvrovanProzentAusgabeAktivieren = False
@@ -150,7 +150,7 @@ Partial Class AdrDSGVO
         Me.btnLoeschen.Location = New System.Drawing.Point(875, 434)
         Me.btnLoeschen.Name = "btnLoeschen"
         Me.btnLoeschen.Size = New System.Drawing.Size(123, 32)
-        Me.btnLoeschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Default
+        Me.btnLoeschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnLoeschen.EvrovanClickOnEnter = False
         Me.btnLoeschen.EvrovanImageKey = "Minus"
         Me.btnLoeschen.TabIndex = 56
@@ -184,7 +184,7 @@ Partial Class AdrDSGVO
         Me.tbxDatenInfo_Loeschen.EvrovanDataBoundProzentBox = False
         Me.tbxDatenInfo_Loeschen.EvrovanFormatEnabled = False
         Me.tbxDatenInfo_Loeschen.EvrovanFormatString = "#,##0.00"
-        Me.tbxDatenInfo_Loeschen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Integer
+        Me.tbxDatenInfo_Loeschen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxDatenInfo_Loeschen.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxDatenInfo_Loeschen.EvrovanOnFocusTextSelected = False
         Me.tbxDatenInfo_Loeschen.EvrovanProzentAusgabeAktivieren = False
@@ -298,7 +298,7 @@ Partial Class AdrDSGVO
         Me.btnKundeSuchen.Location = New System.Drawing.Point(114, 33)
         Me.btnKundeSuchen.Name = "btnKundeSuchen"
         Me.btnKundeSuchen.Size = New System.Drawing.Size(26, 24)
-        Me.btnKundeSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnKundeSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnKundeSuchen.EvrovanClickOnEnter = False
         Me.btnKundeSuchen.EvrovanImageKey = "Suchen"
         Me.btnKundeSuchen.TabIndex = 53
@@ -315,7 +315,7 @@ Partial Class AdrDSGVO
         Me.tbxKundeDaten.EvrovanDataBoundProzentBox = False
         Me.tbxKundeDaten.EvrovanFormatEnabled = False
         Me.tbxKundeDaten.EvrovanFormatString = "#,##0.00"
-        Me.tbxKundeDaten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Integer
+        Me.tbxKundeDaten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxKundeDaten.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxKundeDaten.EvrovanOnFocusTextSelected = False
         Me.tbxKundeDaten.EvrovanProzentAusgabeAktivieren = False
@@ -372,7 +372,7 @@ Partial Class AdrDSGVO
         Me.tbxDatenInfo_Datei.EvrovanDataBoundProzentBox = False
         Me.tbxDatenInfo_Datei.EvrovanFormatEnabled = False
         Me.tbxDatenInfo_Datei.EvrovanFormatString = "#,##0.00"
-        Me.tbxDatenInfo_Datei.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Integer
+        Me.tbxDatenInfo_Datei.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxDatenInfo_Datei.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxDatenInfo_Datei.EvrovanOnFocusTextSelected = False
         Me.tbxDatenInfo_Datei.EvrovanProzentAusgabeAktivieren = False
@@ -390,7 +390,7 @@ Partial Class AdrDSGVO
         Me.btnDateiErzeugen.Location = New System.Drawing.Point(879, 657)
         Me.btnDateiErzeugen.Name = "btnDateiErzeugen"
         Me.btnDateiErzeugen.Size = New System.Drawing.Size(123, 32)
-        Me.btnDateiErzeugen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Default
+        Me.btnDateiErzeugen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnDateiErzeugen.EvrovanClickOnEnter = False
         Me.btnDateiErzeugen.EvrovanImageKey = "Speichern"
         Me.btnDateiErzeugen.TabIndex = 57
@@ -416,7 +416,7 @@ Partial Class AdrDSGVO
         Me.btnKundeSuchen_Infos.Location = New System.Drawing.Point(114, 33)
         Me.btnKundeSuchen_Infos.Name = "btnKundeSuchen_Infos"
         Me.btnKundeSuchen_Infos.Size = New System.Drawing.Size(26, 24)
-        Me.btnKundeSuchen_Infos.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnKundeSuchen_Infos.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnKundeSuchen_Infos.EvrovanClickOnEnter = False
         Me.btnKundeSuchen_Infos.EvrovanImageKey = "Suchen"
         Me.btnKundeSuchen_Infos.TabIndex = 53
@@ -433,7 +433,7 @@ Partial Class AdrDSGVO
         Me.tbxKundeDaten_Infos.EvrovanDataBoundProzentBox = False
         Me.tbxKundeDaten_Infos.EvrovanFormatEnabled = False
         Me.tbxKundeDaten_Infos.EvrovanFormatString = "#,##0.00"
-        Me.tbxKundeDaten_Infos.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Integer
+        Me.tbxKundeDaten_Infos.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxKundeDaten_Infos.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxKundeDaten_Infos.EvrovanOnFocusTextSelected = False
         Me.tbxKundeDaten_Infos.EvrovanProzentAusgabeAktivieren = False
@@ -460,7 +460,7 @@ Partial Class AdrDSGVO
         Me.Name = "AdrDSGVO"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.Off
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.Text = "DSGVO-Tool"
         Me.TabControl1.ResumeLayout(False)
         Me.tabLoeschen.ResumeLayout(False)

@@ -269,7 +269,7 @@ Public Class AdrDSGVO
 
         Catch ex As Exception
             MsgBox(ex.ToString)
-            ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, "FEHLER - Backup wurde NICHT  erzeugt - Adressen Stapellöschen", ProgLog.Wichtigkeit.Fehler)
+            ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, "FEHLER - Backup wurde NICHT  erzeugt - Adressen Stapellöschen", ProgLog.Wichtigkeit.kritisch)
         End Try
     End Sub
 
@@ -314,15 +314,15 @@ Public Class AdrDSGVO
             Dim ok As Boolean = False
             If Not NurPrüfen Then
                 ok = EvrovanMsgBox.Show("ACHTUNG - Sie haben sich für das Löschen von Daten entschieden. Dieser Vorgang kann nicht rückgängig gemacht werden.", _
-                                     EvrovanMsgBoxStyle.ButtonsYesNo, "JA -Daten LÖSCHEN", "NEIN - Abbrechen", "Daten löschen") = EvrovanMsgBoxResult.Yes
+                                     EvrovanMsgBoxStyle.ButtonYesNo, "JA -Daten LÖSCHEN", "NEIN - Abbrechen", "Daten löschen") = EvrovanMsgBoxResult.EvrovanYes
                 If ok Then
                     ok = EvrovanMsgBox.Show("Bitte erstellen Sie vor diesem Vorgang eine aktuelle Datensicherung. Sollten Sie keine aktuelle Sicherung haben, jetzt abbrechen", _
-                                         EvrovanMsgBoxStyle.ButtonsYesNo, "JA - Sicherung vorhanden", "NEIN - Abbrechen", "Datensicherung") = EvrovanMsgBoxResult.Yes
+                                         EvrovanMsgBoxStyle.ButtonYesNo, "JA - Sicherung vorhanden", "NEIN - Abbrechen", "Datensicherung") = EvrovanMsgBoxResult.EvrovanYes
                     If ok Then
                         ' Declining this third prompt leaves ok False, which skips the stored
                         ' procedure and the close below. The first two prompts exit at once
                         ' instead.
-                        ok = EvrovanMsgBox.Show("Soll dieser Kunde endgültig gelöscht werden?", EvrovanMsgBoxStyle.ButtonsYesNo, "JA - die Daten löschen", "NEIN - Abbrechen", "Datensicherung") = EvrovanMsgBoxResult.Yes
+                        ok = EvrovanMsgBox.Show("Soll dieser Kunde endgültig gelöscht werden?", EvrovanMsgBoxStyle.ButtonYesNo, "JA - die Daten löschen", "NEIN - Abbrechen", "Datensicherung") = EvrovanMsgBoxResult.EvrovanYes
                     Else
                         Exit Sub
                     End If
@@ -330,7 +330,7 @@ Public Class AdrDSGVO
                     Exit Sub
                 End If
 
-                ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, "Stapellöschen - Sicherheitsabfragen wurden bestätigt", ProgLog.Wichtigkeit.Fehler)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, "Stapellöschen - Sicherheitsabfragen wurden bestätigt", ProgLog.Wichtigkeit.kritisch)
             Else
                 ok = True
             End If
@@ -341,10 +341,10 @@ Public Class AdrDSGVO
 
                 ' Asked in check-only mode as well, but there the answer has no effect, because
                 ' the backup only runs when NurPrüfen is False.
-                If EvrovanMsgBox.Show("Soll vor dem Löschen der Adresse " & loeschen_Nummer & " eine Sicherung erstellt werden?", EvrovanMsgBoxStyle.YesNo) = EvrovanMsgBoxResult.Yes Then
+                If EvrovanMsgBox.Show("Soll vor dem Löschen der Adresse " & loeschen_Nummer & " eine Sicherung erstellt werden?", EvrovanMsgBoxStyle.ButtonYesNo) = EvrovanMsgBoxResult.EvrovanYes Then
                     If Not NurPrüfen Then
                         Backup_Erstellen()
-                        ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, log, ProgLog.Wichtigkeit.Fehler)
+                        ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, log, ProgLog.Wichtigkeit.kritisch)
                     End If
                 End If
 
@@ -364,7 +364,7 @@ Public Class AdrDSGVO
 
                 SqlCmd.ExecuteNonQuery()
 
-                EvrovanMsgBox.Show(NZ(SqlCmd.Parameters("@Result").Value), EvrovanMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show(NZ(SqlCmd.Parameters("@Result").Value), EvrovanMsgBoxStyle.ButtonOKOnly)
 
                 ' Orders are removed only when the address row is gone after the stored procedure;
                 ' an address still in the table keeps its orders.
@@ -374,7 +374,7 @@ Public Class AdrDSGVO
 
                 If Not NurPrüfen Then
                     LöschungDesKundenSchreiben(loeschen_Nummer, loeschen_Gruppe)
-                    ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, GetAnzahlSätze(), ProgLog.Wichtigkeit.Fehler)
+                    ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, GetAnzahlSätze(), ProgLog.Wichtigkeit.kritisch)
 
                 End If
 
@@ -403,7 +403,7 @@ Public Class AdrDSGVO
         Dim dt As DataTable = AdrConnect.SqlConnector.GetData(sql)
         If dt.Rows.Count > 0 Then
             ' AuftragsLöschen
-            EvrovanMsgBox.Show("Es werden " & dt.Rows.Count & " Aufträge gelöscht.", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Es werden " & dt.Rows.Count & " Aufträge gelöscht.", EvrovanMsgBoxStyle.ButtonOKOnly)
             ' The message before this loop only informs; there is no way to cancel at this point.
             For Each dr As Object In dt.Rows
                 Dim cmd As SqlCommand = AdrConnect.SqlConnector.CreateSqlCommand
@@ -559,22 +559,22 @@ Public Class AdrDSGVO
     Private Sub LöschungDesKundenSchreiben(ByVal Nummer As Integer, ByVal Gruppe As Integer)
 
         If chkStapelAktiv.Checked Then
-            ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, "DSGVO - Stapellöschung durchgeführt", ProgLog.Wichtigkeit.Fehler)
+            ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, "DSGVO - Stapellöschung durchgeführt", ProgLog.Wichtigkeit.kritisch)
         Else
             ' An empty lookup means no address row is left for this number and group.
             If IsStringLeer(AdrConnect.SqlConnector.DLookUp("Nummer", "Adressen", "Nummer=" & Nummer & " AND GRUPPE=" & Gruppe)) Then
-                ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, "DSGVO - Löschung der Adresse: " & Nummer, ProgLog.Wichtigkeit.Fehler)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, "DSGVO - Löschung der Adresse: " & Nummer, ProgLog.Wichtigkeit.kritisch)
             Else
                 If IsStringLeer(AdrConnect.SqlConnector.DLookUp("Nummer", "Adressen", "UnterGruppe = (SELECT Nummer FROM AdrGruppe WHERE Gruppe = 'DSGVO') AND Nummer=" & Nummer & " AND GRUPPE=" & Gruppe)) Then
-                    ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, "DSGVO - Inaktiv gesetzt bei Adresse: " & Nummer, ProgLog.Wichtigkeit.Fehler)
+                    ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, "DSGVO - Inaktiv gesetzt bei Adresse: " & Nummer, ProgLog.Wichtigkeit.kritisch)
                 Else
-                    ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, "DSGVO - FEHLER Inaktiv setzen bei Adresse: " & Nummer, ProgLog.Wichtigkeit.Fehler)
+                    ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, "DSGVO - FEHLER Inaktiv setzen bei Adresse: " & Nummer, ProgLog.Wichtigkeit.kritisch)
                 End If
 
             End If
         End If
 
-        Dim path As String = ProgPfad.DatenPfad
+        Dim path As String = App.ProgPfad.DatenPfad
         Dim file As String = path & "\AdressDatenDSGVO_Protokoll.txt"
         Dim fs As StreamWriter = Nothing
         Try
@@ -664,10 +664,10 @@ Public Class AdrDSGVO
 
     Private Sub DatenDesKundenSchreiben()
 
-        Dim path As String = ProgPfad.DatenPfad & "DSGVO\"
+        Dim path As String = App.ProgPfad.DatenPfad & "DSGVO\"
         ' One file per customer and day. The date part follows the short date format of the
         ' current culture, so it must contain no path separators, as dd.MM.yyyy does not.
-        Dim file As String = ProgPfad.DatenPfad & "DSGVO\" & DatenInfo_Nummer.ToString & "_DSGVO_vom_" & DateTime.Now.ToShortDateString & ".csv"
+        Dim file As String = App.ProgPfad.DatenPfad & "DSGVO\" & DatenInfo_Nummer.ToString & "_DSGVO_vom_" & DateTime.Now.ToShortDateString & ".csv"
 
 
         If Not FileIO.FileSystem.DirectoryExists(path) Then

@@ -111,7 +111,7 @@ Partial Class KISArtikelSuche
         Me.btnSuchen.Location = New System.Drawing.Point(93, 71)
         Me.btnSuchen.Name = "btnSuchen"
         Me.btnSuchen.Size = New System.Drawing.Size(85, 33)
-        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.NormalSize
+        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnSuchen.EvrovanClickOnEnter = False
         Me.btnSuchen.EvrovanImageKey = "Suchen"
         Me.btnSuchen.TabIndex = 84
@@ -137,7 +137,7 @@ Partial Class KISArtikelSuche
         Me.btnArtikelSuchen.Location = New System.Drawing.Point(326, 17)
         Me.btnArtikelSuchen.Name = "btnArtikelSuchen"
         Me.btnArtikelSuchen.Size = New System.Drawing.Size(117, 24)
-        Me.btnArtikelSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.NormalSize
+        Me.btnArtikelSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnArtikelSuchen.EvrovanClickOnEnter = False
         Me.btnArtikelSuchen.EvrovanImageKey = ""
         Me.btnArtikelSuchen.TabIndex = 81
@@ -157,7 +157,7 @@ Partial Class KISArtikelSuche
         Me.txtKurztext1.EvrovanDataBoundProzentBox = False
         Me.txtKurztext1.EvrovanFormatEnabled = False
         Me.txtKurztext1.EvrovanFormatString = "#,##0.00"
-        Me.txtKurztext1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DATENTYP
+        Me.txtKurztext1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtKurztext1.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtKurztext1.EvrovanOnFocusTextSelected = False
         Me.txtKurztext1.EvrovanProzentAusgabeAktivieren = False
@@ -188,7 +188,7 @@ Partial Class KISArtikelSuche
         Me.txtBestellNr.EvrovanDataBoundProzentBox = False
         Me.txtBestellNr.EvrovanFormatEnabled = False
         Me.txtBestellNr.EvrovanFormatString = "#,##0.00"
-        Me.txtBestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DATENTYP
+        Me.txtBestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBestellNr.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtBestellNr.EvrovanOnFocusTextSelected = False
         Me.txtBestellNr.EvrovanProzentAusgabeAktivieren = False
@@ -229,7 +229,7 @@ Partial Class KISArtikelSuche
         Me.btnAdrSuchen.Location = New System.Drawing.Point(178, 16)
         Me.btnAdrSuchen.Name = "btnAdrSuchen"
         Me.btnAdrSuchen.Size = New System.Drawing.Size(125, 24)
-        Me.btnAdrSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.NormalSize
+        Me.btnAdrSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAdrSuchen.EvrovanClickOnEnter = False
         Me.btnAdrSuchen.EvrovanImageKey = ""
         Me.btnAdrSuchen.TabIndex = 17
@@ -366,7 +366,7 @@ Partial Class KISArtikelSuche
         Me.grdArtikel.EvrovanDGVEditColumns = Nothing
         Me.grdArtikel.EvrovanDGVEnableFilter = True
         Me.grdArtikel.EvrovanDGVRegistryKey = "KISArtikelSuche_grdArtikel"
-        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NO_SAVE
+        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdArtikel.TabIndex = 13
         '
         'KISArtikelSuche

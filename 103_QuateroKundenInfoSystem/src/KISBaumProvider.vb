@@ -123,7 +123,7 @@ Public Class KISBaumProvider
     ''' <summary>
     ''' Settings are loaded before the image list is assigned. A tree must already be set.
     ''' </summary>
-    Public Sub Init()
+    Public Sub Init() Implements IKISBaumProvider.Init
         LoadVorgabewerte()
         _Baum.ImageList = DirectCast(Basis.App.Bilder, Basis.FormsCore.BilderCore).ImageListMenueImage
     End Sub
@@ -132,7 +132,7 @@ Public Class KISBaumProvider
     ''' Passing a main node switches the mode to AddElementsToMainNode. Passing Nothing later
     ''' does not switch it back.
     ''' </summary>
-    Public Sub SetProviderParameters(ByVal nBaum As System.Windows.Forms.TreeView, ByVal nMainNode As System.Windows.Forms.TreeNode, ByVal nMainForm As IBaumKISMainForm)
+    Public Sub SetProviderParameters(ByVal nBaum As System.Windows.Forms.TreeView, ByVal nMainNode As System.Windows.Forms.TreeNode, ByVal nMainForm As IBaumKISMainForm) Implements IKISBaumProvider.SetProviderParameters
         If nMainNode IsNot Nothing Then _GenerateBaumOpt = GenerateBaumOption.AddElementsToMainNode
         _Baum = nBaum
         _MainNode = nMainNode
@@ -170,7 +170,7 @@ Public Class KISBaumProvider
         End Get
     End Property
 
-    Public Property BearbeitenStatus As Boolean
+    Public Property BearbeitenStatus As Boolean Implements IKISBaumProvider.BearbeitenStatus
 
     ''' <summary>
     ''' The "n" format uses the current culture's separators. Example: 1234.5 gives "1,234.50"
@@ -1236,11 +1236,11 @@ Public Class KISBaumProvider
 
         Select Case BaumTag.ElementTyp
             Case KISBaumElementOption.Adresse
-                Dim detailAdresse As KISDetailAdresse
-                If Me._MainForm.DetailFormHolder.SubForm IsNot Nothing AndAlso TypeOf Me._MainForm.DetailFormHolder.SubForm Is KISDetailAdresse Then
-                    detailAdresse = DirectCast(Me._MainForm.DetailFormHolder.SubForm, KISDetailAdresse)
+                Dim detailAdresse As KISDetailInfo
+                If Me._MainForm.DetailFormHolder.SubForm IsNot Nothing AndAlso TypeOf Me._MainForm.DetailFormHolder.SubForm Is KISDetailInfo Then
+                    detailAdresse = DirectCast(Me._MainForm.DetailFormHolder.SubForm, KISDetailInfo)
                 Else
-                    detailAdresse = New KISDetailAdresse(_MainForm, Me)
+                    detailAdresse = New KISDetailInfo(_MainForm, Me)
                     _MainForm.DetailFormHolder.SubForm = detailAdresse
                 End If
                 detailAdresse.ShowAdresse(BaumTag.BaumAdresse)
@@ -1530,7 +1530,7 @@ Public Class KISBaumProvider
         _MainForm.Cursor = Cursors.Default
     End Sub
 
-    Public Sub CreatePopUpMenue(ByVal nPopUp As Basis.Forms.PopUp) Implements IKISBaumProvider.CreatePopUpMenue
+    Public Sub CreatePopUpMenue(ByVal nPopUp As Basis.Forms.PopUp)
         ' A separator is added only when group items come before the settings item.
         If nPopUp.ContextMenuStrip.Items.Count > 0 Then
             nPopUp.AddItemSeperator()
@@ -1613,7 +1613,7 @@ Public Class KISBaumProvider
             MainFormIKISMain.UngenaueSuche = Registry.RegistryBool.GetSetting(RegistrySection.KundenInfoSystem, "BaumUngenaueSuche", True)
         End If
 
-        _EKPreiseAnzeigen = Basis.ZugriffRecht.Berechtigt(Basis.ZugriffRecht.ZurgriffsRechtTyp.Artikel_EinkaufsPreis)
+        _EKPreiseAnzeigen = Basis.ZugriffRecht.Berechtigt(Basis.ZugriffRecht.ZurgriffsRechtTyp.EKPreise_ansehen)
         ' Any nonzero registry value turns on all statuses.
         _ProjektAlleStatusAnzeigen = (Registry.RegistryInt.GetSetting(RegistrySection.Allgemein_Infos, "KIS_AlleStatus", 0) <> 0)
 
@@ -1636,7 +1636,7 @@ Public Class KISBaumProvider
 #Region "Einstellungen (Vorgabewerte)"
 
     Public Sub OpenEinstellungen()
-        Basis.Vorgaben.ProgramOptionsAufruf.OpenProgramOptions(Basis.Vorgaben.VorgabeParentNode.KundenInfoLeiste.ToString, "Vorgaben")
+        Basis.Vorgaben.ProgramOptionsAufruf.OpenProgramOptions(Basis.Vorgaben.VorgabeParentNode.KIS.ToString, "Vorgaben")
         Me.LoadVorgabewerte() 'danach nochmal neu einlesen!
 
     End Sub
@@ -1649,7 +1649,7 @@ Public Class KISBaumProvider
 
 #Region "Sonstige Funktionen..."
 
-    Public Sub Dispose()
+    Public Sub Dispose() Implements IKISBaumProvider.Dispose
         _MainForm = Nothing
         _Baum = Nothing
         _BackgroundWorkerBaum = Nothing
@@ -1709,7 +1709,7 @@ Public Class KISBaumProvider
         End If
     End Sub
 
-    Public Sub ShowAdresse(ByVal nSuchAdr As Adresse)
+    Public Sub ShowAdresse(ByVal nSuchAdr As Adresse) Implements IKISBaumProvider.ShowAdresse
         ShowAdressen(New AdresseCollection(nSuchAdr))
     End Sub
 

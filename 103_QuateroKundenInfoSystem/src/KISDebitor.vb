@@ -95,10 +95,10 @@ Public Class KISDebitor
 
         ' Either licence is enough. The DebitorenFibu check runs only when DebitorenFibu_Lizenz2
         ' is not enabled.
-        If Not Basis.Registrierung.ModulFreigeschalten(Basis.Registrierung.Modul.DebitorenFibu_Lizenz2, False) AndAlso
-           Not Basis.Registrierung.ModulFreigeschalten(Basis.Registrierung.Modul.DebitorenFibu, True) Then Exit Sub
+        If Not Basis.Registrierung.ModulFreigeschalten(Basis.Registrierung.Modul.DebitorenOhneMahnwesen, False) AndAlso
+           Not Basis.Registrierung.ModulFreigeschalten(Basis.Registrierung.Modul.DebitorenMitMahnwesen, True) Then Exit Sub
         ' The access right is checked only after a licence check has passed.
-        If Not Basis.ZugriffRecht.Berechtigt(Basis.ZugriffRecht.ZurgriffsRechtTyp.DebitorenVerwaltung, True) Then Exit Sub
+        If Not Basis.ZugriffRecht.Berechtigt(Basis.ZugriffRecht.ZurgriffsRechtTyp.Debitoren, True) Then Exit Sub
         Dim ha As New FiBu.Access.InteropStart
         ha.ShowDebitor(Me.RechNr)
     End Sub

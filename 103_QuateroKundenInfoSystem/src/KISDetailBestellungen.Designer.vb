@@ -74,7 +74,7 @@ Partial Class KISDetailBestellungen
         Me.btnBestellungAnzeigen.Location = New System.Drawing.Point(9, 570)
         Me.btnBestellungAnzeigen.Name = "btnBestellungAnzeigen"
         Me.btnBestellungAnzeigen.Size = New System.Drawing.Size(145, 32)
-        Me.btnBestellungAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.EvrovanNormal
+        Me.btnBestellungAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnBestellungAnzeigen.EvrovanClickOnEnter = False
         Me.btnBestellungAnzeigen.EvrovanImageKey = "Bestellwesen"
         Me.btnBestellungAnzeigen.TabIndex = 81
@@ -144,7 +144,7 @@ Partial Class KISDetailBestellungen
         Me.txtReklamationsquoteAktJahr.EvrovanDataBoundProzentBox = False
         Me.txtReklamationsquoteAktJahr.EvrovanFormatEnabled = True
         Me.txtReklamationsquoteAktJahr.EvrovanFormatString = "#,##0.00"
-        Me.txtReklamationsquoteAktJahr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanTypDouble
+        Me.txtReklamationsquoteAktJahr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtReklamationsquoteAktJahr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtReklamationsquoteAktJahr.EvrovanOnFocusTextSelected = False
         Me.txtReklamationsquoteAktJahr.EvrovanProzentAusgabeAktivieren = False
@@ -164,7 +164,7 @@ Partial Class KISDetailBestellungen
         Me.txtReklamationsquoteGesamt.EvrovanDataBoundProzentBox = False
         Me.txtReklamationsquoteGesamt.EvrovanFormatEnabled = True
         Me.txtReklamationsquoteGesamt.EvrovanFormatString = "#,##0.00"
-        Me.txtReklamationsquoteGesamt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanTypDouble
+        Me.txtReklamationsquoteGesamt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtReklamationsquoteGesamt.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtReklamationsquoteGesamt.EvrovanOnFocusTextSelected = False
         Me.txtReklamationsquoteGesamt.EvrovanProzentAusgabeAktivieren = False
@@ -193,7 +193,7 @@ Partial Class KISDetailBestellungen
         Me.txtReklamationenAktJahr.EvrovanDataBoundProzentBox = False
         Me.txtReklamationenAktJahr.EvrovanFormatEnabled = True
         Me.txtReklamationenAktJahr.EvrovanFormatString = "#,##0.00"
-        Me.txtReklamationenAktJahr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanTypDouble
+        Me.txtReklamationenAktJahr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtReklamationenAktJahr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtReklamationenAktJahr.EvrovanOnFocusTextSelected = False
         Me.txtReklamationenAktJahr.EvrovanProzentAusgabeAktivieren = False
@@ -213,7 +213,7 @@ Partial Class KISDetailBestellungen
         Me.txtReklamationenGesamt.EvrovanDataBoundProzentBox = False
         Me.txtReklamationenGesamt.EvrovanFormatEnabled = True
         Me.txtReklamationenGesamt.EvrovanFormatString = "#,##0.00"
-        Me.txtReklamationenGesamt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanTypDouble
+        Me.txtReklamationenGesamt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtReklamationenGesamt.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtReklamationenGesamt.EvrovanOnFocusTextSelected = False
         Me.txtReklamationenGesamt.EvrovanProzentAusgabeAktivieren = False
@@ -242,7 +242,7 @@ Partial Class KISDetailBestellungen
         Me.txtPreisanfragenAktJahr.EvrovanDataBoundProzentBox = False
         Me.txtPreisanfragenAktJahr.EvrovanFormatEnabled = True
         Me.txtPreisanfragenAktJahr.EvrovanFormatString = "#,##0.00"
-        Me.txtPreisanfragenAktJahr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanTypDouble
+        Me.txtPreisanfragenAktJahr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtPreisanfragenAktJahr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtPreisanfragenAktJahr.EvrovanOnFocusTextSelected = False
         Me.txtPreisanfragenAktJahr.EvrovanProzentAusgabeAktivieren = False
@@ -262,7 +262,7 @@ Partial Class KISDetailBestellungen
         Me.txtPreisanfragenGesamt.EvrovanDataBoundProzentBox = False
         Me.txtPreisanfragenGesamt.EvrovanFormatEnabled = True
         Me.txtPreisanfragenGesamt.EvrovanFormatString = "#,##0.00"
-        Me.txtPreisanfragenGesamt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanTypDouble
+        Me.txtPreisanfragenGesamt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtPreisanfragenGesamt.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtPreisanfragenGesamt.EvrovanOnFocusTextSelected = False
         Me.txtPreisanfragenGesamt.EvrovanProzentAusgabeAktivieren = False
@@ -300,7 +300,7 @@ Partial Class KISDetailBestellungen
         Me.txtBestellungenAktJahr.EvrovanDataBoundProzentBox = False
         Me.txtBestellungenAktJahr.EvrovanFormatEnabled = True
         Me.txtBestellungenAktJahr.EvrovanFormatString = "#,##0.00"
-        Me.txtBestellungenAktJahr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanTypDouble
+        Me.txtBestellungenAktJahr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBestellungenAktJahr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBestellungenAktJahr.EvrovanOnFocusTextSelected = False
         Me.txtBestellungenAktJahr.EvrovanProzentAusgabeAktivieren = False
@@ -329,7 +329,7 @@ Partial Class KISDetailBestellungen
         Me.txtBestellungenGesamt.EvrovanDataBoundProzentBox = False
         Me.txtBestellungenGesamt.EvrovanFormatEnabled = True
         Me.txtBestellungenGesamt.EvrovanFormatString = "#,##0.00"
-        Me.txtBestellungenGesamt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanTypDouble
+        Me.txtBestellungenGesamt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBestellungenGesamt.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBestellungenGesamt.EvrovanOnFocusTextSelected = False
         Me.txtBestellungenGesamt.EvrovanProzentAusgabeAktivieren = False
@@ -439,7 +439,7 @@ Partial Class KISDetailBestellungen
         Me.grdBestellungen.EvrovanDGVEditColumns = Nothing
         Me.grdBestellungen.EvrovanDGVEnableFilter = True
         Me.grdBestellungen.EvrovanDGVRegistryKey = "KISDetailBestellungen_grdBestellungen"
-        Me.grdBestellungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.EvrovanDGVSaveOptionNotSet
+        Me.grdBestellungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdBestellungen.EvrovanDGVStyle = True
         Me.grdBestellungen.TabIndex = 3
         '
@@ -473,7 +473,7 @@ Partial Class KISDetailBestellungen
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.shid_Projekt_Terminplaner
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.KIS
         Me.Text = "Bestellungen"
         CType(Me.bsBestellungen, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox1.ResumeLayout(False)

@@ -13,9 +13,9 @@ Public Class KISDetailBestellungen
     Inherits EvrovanForm
     Implements IKISDetailForm
 
-    Public Property Adresse As Adresse Implements IKISDetailForm.Adresse
-    Public Property MainForm() As IBaumKISMainForm Implements IKISDetailForm.MainForm
-    Public Property KISBaum As KISBaumProvider Implements IKISDetailForm.KISBaum
+    Public Property Adresse As Adresse
+    Public Property MainForm() As IBaumKISMainForm
+    Public Property KISBaum As KISBaumProvider
 
     ''' <summary>
     ''' Konstruktor ohne Parameter muß wegen Designer vorhanden sein.
@@ -33,7 +33,7 @@ Public Class KISDetailBestellungen
         InitializeComponent()
 
         Me.MainForm = MainForm
-        If Me.MainForm IsNot Nothing Then Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.shid_Projekt_Terminplaner
+        If Me.MainForm IsNot Nothing Then Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.KIS
         Me.KISBaum = KISBaum
 
         EvrovanFormMouseDownEnabled = True
@@ -85,8 +85,8 @@ Public Class KISDetailBestellungen
 
         ' Formats are set after binding because the columns exist only once the data source is
         ' assigned.
-        grdBestellungen.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.ValueDate)
-        grdBestellungen.SetColumnFormat("BestellBetrag", EvrovanDataGridViewColumnFormat.ValueCurrency)
+        grdBestellungen.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.Datum)
+        grdBestellungen.SetColumnFormat("BestellBetrag", EvrovanDataGridViewColumnFormat.Betrag)
 
         ' The navigator is bound to the new list so its record count matches it.
         bNavBestellungen.BindingSource = bsBestellungen

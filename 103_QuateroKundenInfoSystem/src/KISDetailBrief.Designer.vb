@@ -121,7 +121,7 @@ Partial Class KISDetailBrief
         Me.txtName3.EvrovanDataBoundProzentBox = False
         Me.txtName3.EvrovanFormatEnabled = False
         Me.txtName3.EvrovanFormatString = "#,##0.00"
-        Me.txtName3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sykFormatTypCurrency
+        Me.txtName3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtName3.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtName3.EvrovanOnFocusTextSelected = False
         Me.txtName3.EvrovanProzentAusgabeAktivieren = False
@@ -149,7 +149,7 @@ Partial Class KISDetailBrief
         Me.txteMail.EvrovanDataBoundProzentBox = False
         Me.txteMail.EvrovanFormatEnabled = False
         Me.txteMail.EvrovanFormatString = "#,##0.00"
-        Me.txteMail.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sykFormatTypCurrency
+        Me.txteMail.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txteMail.EvrovanOnFocusCursorOnTextEnd = False
         Me.txteMail.EvrovanOnFocusTextSelected = False
         Me.txteMail.EvrovanProzentAusgabeAktivieren = False
@@ -177,7 +177,7 @@ Partial Class KISDetailBrief
         Me.txtTel.EvrovanDataBoundProzentBox = False
         Me.txtTel.EvrovanFormatEnabled = False
         Me.txtTel.EvrovanFormatString = "#,##0.00"
-        Me.txtTel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sykFormatTypCurrency
+        Me.txtTel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtTel.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtTel.EvrovanOnFocusTextSelected = False
         Me.txtTel.EvrovanProzentAusgabeAktivieren = False
@@ -205,7 +205,7 @@ Partial Class KISDetailBrief
         Me.txtFax.EvrovanDataBoundProzentBox = False
         Me.txtFax.EvrovanFormatEnabled = False
         Me.txtFax.EvrovanFormatString = "#,##0.00"
-        Me.txtFax.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sykFormatTypCurrency
+        Me.txtFax.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFax.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFax.EvrovanOnFocusTextSelected = False
         Me.txtFax.EvrovanProzentAusgabeAktivieren = False
@@ -233,7 +233,7 @@ Partial Class KISDetailBrief
         Me.txtzuHänden.EvrovanDataBoundProzentBox = False
         Me.txtzuHänden.EvrovanFormatEnabled = False
         Me.txtzuHänden.EvrovanFormatString = "#,##0.00"
-        Me.txtzuHänden.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sykFormatTypCurrency
+        Me.txtzuHänden.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtzuHänden.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtzuHänden.EvrovanOnFocusTextSelected = False
         Me.txtzuHänden.EvrovanProzentAusgabeAktivieren = False
@@ -261,7 +261,7 @@ Partial Class KISDetailBrief
         Me.txtLand.EvrovanDataBoundProzentBox = False
         Me.txtLand.EvrovanFormatEnabled = False
         Me.txtLand.EvrovanFormatString = "#,##0.00"
-        Me.txtLand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sykFormatTypCurrency
+        Me.txtLand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtLand.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtLand.EvrovanOnFocusTextSelected = False
         Me.txtLand.EvrovanProzentAusgabeAktivieren = False
@@ -280,7 +280,7 @@ Partial Class KISDetailBrief
         Me.txtOrt.EvrovanDataBoundProzentBox = False
         Me.txtOrt.EvrovanFormatEnabled = False
         Me.txtOrt.EvrovanFormatString = "#,##0.00"
-        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sykFormatTypCurrency
+        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtOrt.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtOrt.EvrovanOnFocusTextSelected = False
         Me.txtOrt.EvrovanProzentAusgabeAktivieren = False
@@ -308,7 +308,7 @@ Partial Class KISDetailBrief
         Me.txtPLZ.EvrovanDataBoundProzentBox = False
         Me.txtPLZ.EvrovanFormatEnabled = False
         Me.txtPLZ.EvrovanFormatString = "#,##0.00"
-        Me.txtPLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sykFormatTypCurrency
+        Me.txtPLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtPLZ.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtPLZ.EvrovanOnFocusTextSelected = False
         Me.txtPLZ.EvrovanProzentAusgabeAktivieren = False
@@ -336,7 +336,7 @@ Partial Class KISDetailBrief
         Me.txtStraße.EvrovanDataBoundProzentBox = False
         Me.txtStraße.EvrovanFormatEnabled = False
         Me.txtStraße.EvrovanFormatString = "#,##0.00"
-        Me.txtStraße.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sykFormatTypCurrency
+        Me.txtStraße.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtStraße.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtStraße.EvrovanOnFocusTextSelected = False
         Me.txtStraße.EvrovanProzentAusgabeAktivieren = False
@@ -364,7 +364,7 @@ Partial Class KISDetailBrief
         Me.txtName2.EvrovanDataBoundProzentBox = False
         Me.txtName2.EvrovanFormatEnabled = False
         Me.txtName2.EvrovanFormatString = "#,##0.00"
-        Me.txtName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sykFormatTypCurrency
+        Me.txtName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtName2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtName2.EvrovanOnFocusTextSelected = False
         Me.txtName2.EvrovanProzentAusgabeAktivieren = False
@@ -392,7 +392,7 @@ Partial Class KISDetailBrief
         Me.txtName1.EvrovanDataBoundProzentBox = False
         Me.txtName1.EvrovanFormatEnabled = False
         Me.txtName1.EvrovanFormatString = "#,##0.00"
-        Me.txtName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sykFormatTypCurrency
+        Me.txtName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtName1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtName1.EvrovanOnFocusTextSelected = False
         Me.txtName1.EvrovanProzentAusgabeAktivieren = False
@@ -429,7 +429,7 @@ Partial Class KISDetailBrief
         Me.txtAnrede.EvrovanDataBoundProzentBox = False
         Me.txtAnrede.EvrovanFormatEnabled = False
         Me.txtAnrede.EvrovanFormatString = "#,##0.00"
-        Me.txtAnrede.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sykFormatTypCurrency
+        Me.txtAnrede.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtAnrede.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAnrede.EvrovanOnFocusTextSelected = False
         Me.txtAnrede.EvrovanProzentAusgabeAktivieren = False
@@ -472,7 +472,7 @@ Partial Class KISDetailBrief
         Me.btnBriefAnzeigen.Location = New System.Drawing.Point(9, 579)
         Me.btnBriefAnzeigen.Name = "btnBriefAnzeigen"
         Me.btnBriefAnzeigen.Size = New System.Drawing.Size(118, 32)
-        Me.btnBriefAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.sykMarge2Lines
+        Me.btnBriefAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnBriefAnzeigen.EvrovanClickOnEnter = False
         Me.btnBriefAnzeigen.EvrovanImageKey = "Brief"
         Me.btnBriefAnzeigen.TabIndex = 40
@@ -515,7 +515,7 @@ Partial Class KISDetailBrief
         Me.txtDatum.EvrovanDataBoundProzentBox = False
         Me.txtDatum.EvrovanFormatEnabled = False
         Me.txtDatum.EvrovanFormatString = "#,##0.00"
-        Me.txtDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sykFormatTypCurrency
+        Me.txtDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtDatum.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtDatum.EvrovanOnFocusTextSelected = False
         Me.txtDatum.EvrovanProzentAusgabeAktivieren = False
@@ -534,7 +534,7 @@ Partial Class KISDetailBrief
         Me.txtIhreNachricht.EvrovanDataBoundProzentBox = False
         Me.txtIhreNachricht.EvrovanFormatEnabled = False
         Me.txtIhreNachricht.EvrovanFormatString = "#,##0.00"
-        Me.txtIhreNachricht.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sykFormatTypCurrency
+        Me.txtIhreNachricht.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtIhreNachricht.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtIhreNachricht.EvrovanOnFocusTextSelected = False
         Me.txtIhreNachricht.EvrovanProzentAusgabeAktivieren = False
@@ -553,7 +553,7 @@ Partial Class KISDetailBrief
         Me.txtUnsereNachricht.EvrovanDataBoundProzentBox = False
         Me.txtUnsereNachricht.EvrovanFormatEnabled = False
         Me.txtUnsereNachricht.EvrovanFormatString = "#,##0.00"
-        Me.txtUnsereNachricht.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sykFormatTypCurrency
+        Me.txtUnsereNachricht.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUnsereNachricht.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtUnsereNachricht.EvrovanOnFocusTextSelected = False
         Me.txtUnsereNachricht.EvrovanProzentAusgabeAktivieren = False
@@ -599,7 +599,7 @@ Partial Class KISDetailBrief
         Me.txtSachbearbeiter.EvrovanDataBoundProzentBox = False
         Me.txtSachbearbeiter.EvrovanFormatEnabled = False
         Me.txtSachbearbeiter.EvrovanFormatString = "#,##0.00"
-        Me.txtSachbearbeiter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sykFormatTypCurrency
+        Me.txtSachbearbeiter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSachbearbeiter.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSachbearbeiter.EvrovanOnFocusTextSelected = False
         Me.txtSachbearbeiter.EvrovanProzentAusgabeAktivieren = False
@@ -618,7 +618,7 @@ Partial Class KISDetailBrief
         Me.txtIZeichen.EvrovanDataBoundProzentBox = False
         Me.txtIZeichen.EvrovanFormatEnabled = False
         Me.txtIZeichen.EvrovanFormatString = "#,##0.00"
-        Me.txtIZeichen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sykFormatTypCurrency
+        Me.txtIZeichen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtIZeichen.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtIZeichen.EvrovanOnFocusTextSelected = False
         Me.txtIZeichen.EvrovanProzentAusgabeAktivieren = False
@@ -637,7 +637,7 @@ Partial Class KISDetailBrief
         Me.txtUZeichen.EvrovanDataBoundProzentBox = False
         Me.txtUZeichen.EvrovanFormatEnabled = False
         Me.txtUZeichen.EvrovanFormatString = "#,##0.00"
-        Me.txtUZeichen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sykFormatTypCurrency
+        Me.txtUZeichen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUZeichen.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtUZeichen.EvrovanOnFocusTextSelected = False
         Me.txtUZeichen.EvrovanProzentAusgabeAktivieren = False
@@ -692,7 +692,7 @@ Partial Class KISDetailBrief
         Me.txtBetreff.EvrovanDataBoundProzentBox = False
         Me.txtBetreff.EvrovanFormatEnabled = False
         Me.txtBetreff.EvrovanFormatString = "#,##0.00"
-        Me.txtBetreff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sykFormatTypCurrency
+        Me.txtBetreff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBetreff.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetreff.EvrovanOnFocusTextSelected = False
         Me.txtBetreff.EvrovanProzentAusgabeAktivieren = False
@@ -738,7 +738,7 @@ Partial Class KISDetailBrief
         Me.txtBestellVorgang.EvrovanDataBoundProzentBox = False
         Me.txtBestellVorgang.EvrovanFormatEnabled = False
         Me.txtBestellVorgang.EvrovanFormatString = "#,##0.00"
-        Me.txtBestellVorgang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sykFormatTypCurrency
+        Me.txtBestellVorgang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBestellVorgang.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBestellVorgang.EvrovanOnFocusTextSelected = False
         Me.txtBestellVorgang.EvrovanProzentAusgabeAktivieren = False
@@ -758,7 +758,7 @@ Partial Class KISDetailBrief
         Me.txtProjektVorgang.EvrovanDataBoundProzentBox = False
         Me.txtProjektVorgang.EvrovanFormatEnabled = False
         Me.txtProjektVorgang.EvrovanFormatString = "#,##0.00"
-        Me.txtProjektVorgang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sykFormatTypCurrency
+        Me.txtProjektVorgang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtProjektVorgang.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtProjektVorgang.EvrovanOnFocusTextSelected = False
         Me.txtProjektVorgang.EvrovanProzentAusgabeAktivieren = False
@@ -778,7 +778,7 @@ Partial Class KISDetailBrief
         Me.txtRegieVorgang.EvrovanDataBoundProzentBox = False
         Me.txtRegieVorgang.EvrovanFormatEnabled = False
         Me.txtRegieVorgang.EvrovanFormatString = "#,##0.00"
-        Me.txtRegieVorgang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.sykFormatTypCurrency
+        Me.txtRegieVorgang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRegieVorgang.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRegieVorgang.EvrovanOnFocusTextSelected = False
         Me.txtRegieVorgang.EvrovanProzentAusgabeAktivieren = False
@@ -836,7 +836,7 @@ Partial Class KISDetailBrief
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.sykFormularKISVorgang
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.KIS
         Me.Text = "Vorgang"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()

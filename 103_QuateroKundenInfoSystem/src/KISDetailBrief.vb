@@ -53,7 +53,7 @@ Public Class KISDetailBrief
         Me.MainForm = MainForm
         ' Nothing when built through the parameterless constructor.
         If Me.MainForm IsNot Nothing Then
-            Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.sykFormularKISVorgang
+            Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.KIS
         End If
 
         Me.KISBaum = KISBaum

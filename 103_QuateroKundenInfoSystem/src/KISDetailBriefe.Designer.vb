@@ -116,7 +116,7 @@ Partial Class KISDetailBriefe
         Me.grdBriefe.EvrovanDGVEditColumns = Nothing
         Me.grdBriefe.EvrovanDGVEnableFilter = True
         Me.grdBriefe.EvrovanDGVRegistryKey = "KISDetailBriefe_grdBriefe"
-        Me.grdBriefe.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.No
+        Me.grdBriefe.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdBriefe.EvrovanDGVStyle = True
         Me.grdBriefe.TabIndex = 2
         '
@@ -201,7 +201,7 @@ Partial Class KISDetailBriefe
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.KISBriefe
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.KIS
         Me.Text = "Briefe"
         CType(Me.grdBriefe, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.bNavBriefe, System.ComponentModel.ISupportInitialize).EndInit()

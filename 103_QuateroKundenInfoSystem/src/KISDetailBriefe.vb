@@ -6,9 +6,9 @@ Imports Quatero.Controls
 Public Class KISDetailBriefe
     Implements IKISDetailForm
 
-    Public Property Adresse() As Adressen.Allgemein.Adresse Implements IKISDetailForm.Adresse
-    Public Property MainForm() As Allgemein.IBaumKISMainForm Implements IKISDetailForm.MainForm
-    Public Property KISBaum() As KISBaumProvider Implements IKISDetailForm.KISBaum
+    Public Property Adresse() As Adressen.Allgemein.Adresse
+    Public Property MainForm() As Allgemein.IBaumKISMainForm
+    Public Property KISBaum() As KISBaumProvider
 
     Public Sub New()
         Me.New(Nothing, Nothing)
@@ -18,7 +18,7 @@ Public Class KISDetailBriefe
         InitializeComponent()
         Me.MainForm = MainForm
         If Not IsNothing(Me.MainForm) Then
-            Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.KISBriefe
+            Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.KIS
         End If
         Me.KISBaum = KISBaum
 
@@ -49,9 +49,9 @@ Public Class KISDetailBriefe
         Me.grdBriefe.DataSource = Nothing
         Me.grdBriefe.DataSource = Me.bsBriefe
 
-        Me.grdBriefe.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.ShortDate)
-        Me.grdBriefe.SetColumnFormat("UnsereNachrichtVom", EvrovanDataGridViewColumnFormat.ShortDate)
-        Me.grdBriefe.SetColumnFormat("IhreNachrichtVom", EvrovanDataGridViewColumnFormat.ShortDate)
+        Me.grdBriefe.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.Datum)
+        Me.grdBriefe.SetColumnFormat("UnsereNachrichtVom", EvrovanDataGridViewColumnFormat.Datum)
+        Me.grdBriefe.SetColumnFormat("IhreNachrichtVom", EvrovanDataGridViewColumnFormat.Datum)
 
         Me.bNavBriefe.BindingSource = bsBriefe
 

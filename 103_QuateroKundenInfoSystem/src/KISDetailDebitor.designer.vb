@@ -212,7 +212,7 @@ Partial Class KISDetailDebitor
         Me.grdBuchungen.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn11)
         Me.grdBuchungen.EvrovanDGVEditColumns = Nothing
         Me.grdBuchungen.EvrovanDGVRegistryKey = "KISDetailDebitor_grdBuchungen"
-        Me.grdBuchungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.ColumnPosition
+        Me.grdBuchungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.grdBuchungen.EvrovanDGVStyle = True
         Me.grdBuchungen.TabIndex = 3
         '
@@ -224,7 +224,7 @@ Partial Class KISDetailDebitor
         Me.btnDebitorAnzeigen.Location = New System.Drawing.Point(9, 556)
         Me.btnDebitorAnzeigen.Name = "btnDebitorAnzeigen"
         Me.btnDebitorAnzeigen.Size = New System.Drawing.Size(133, 32)
-        Me.btnDebitorAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Default
+        Me.btnDebitorAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnDebitorAnzeigen.EvrovanClickOnEnter = False
         Me.btnDebitorAnzeigen.EvrovanImageKey = "Debitoren"
         Me.btnDebitorAnzeigen.TabIndex = 40
@@ -282,7 +282,7 @@ Partial Class KISDetailDebitor
         Me.txtDruckwährung.EvrovanDataBoundProzentBox = False
         Me.txtDruckwährung.EvrovanFormatEnabled = False
         Me.txtDruckwährung.EvrovanFormatString = "#,##0.00"
-        Me.txtDruckwährung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtDruckwährung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtDruckwährung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtDruckwährung.EvrovanOnFocusTextSelected = False
         Me.txtDruckwährung.EvrovanProzentAusgabeAktivieren = False
@@ -301,7 +301,7 @@ Partial Class KISDetailDebitor
         Me.txtMwStSatz.EvrovanDataBoundProzentBox = False
         Me.txtMwStSatz.EvrovanFormatEnabled = False
         Me.txtMwStSatz.EvrovanFormatString = "#,##0.00"
-        Me.txtMwStSatz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtMwStSatz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMwStSatz.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMwStSatz.EvrovanOnFocusTextSelected = False
         Me.txtMwStSatz.EvrovanProzentAusgabeAktivieren = False
@@ -320,7 +320,7 @@ Partial Class KISDetailDebitor
         Me.txtKST.EvrovanDataBoundProzentBox = False
         Me.txtKST.EvrovanFormatEnabled = False
         Me.txtKST.EvrovanFormatString = "#,##0.00"
-        Me.txtKST.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtKST.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtKST.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtKST.EvrovanOnFocusTextSelected = False
         Me.txtKST.EvrovanProzentAusgabeAktivieren = False
@@ -339,7 +339,7 @@ Partial Class KISDetailDebitor
         Me.txtSachbearbeiter.EvrovanDataBoundProzentBox = False
         Me.txtSachbearbeiter.EvrovanFormatEnabled = False
         Me.txtSachbearbeiter.EvrovanFormatString = "#,##0.00"
-        Me.txtSachbearbeiter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtSachbearbeiter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSachbearbeiter.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSachbearbeiter.EvrovanOnFocusTextSelected = False
         Me.txtSachbearbeiter.EvrovanProzentAusgabeAktivieren = False
@@ -378,7 +378,7 @@ Partial Class KISDetailDebitor
         Me.txtFiBuKonto.EvrovanDataBoundProzentBox = False
         Me.txtFiBuKonto.EvrovanFormatEnabled = False
         Me.txtFiBuKonto.EvrovanFormatString = "#,##0.00"
-        Me.txtFiBuKonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtFiBuKonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFiBuKonto.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFiBuKonto.EvrovanOnFocusTextSelected = False
         Me.txtFiBuKonto.EvrovanProzentAusgabeAktivieren = False
@@ -425,7 +425,7 @@ Partial Class KISDetailDebitor
         Me.txtMahnstufe.EvrovanDataBoundProzentBox = False
         Me.txtMahnstufe.EvrovanFormatEnabled = False
         Me.txtMahnstufe.EvrovanFormatString = "#,##0.00"
-        Me.txtMahnstufe.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtMahnstufe.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMahnstufe.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMahnstufe.EvrovanOnFocusTextSelected = False
         Me.txtMahnstufe.EvrovanProzentAusgabeAktivieren = False
@@ -527,7 +527,7 @@ Partial Class KISDetailDebitor
         Me.txtSkontoziel.EvrovanDataBoundProzentBox = False
         Me.txtSkontoziel.EvrovanFormatEnabled = False
         Me.txtSkontoziel.EvrovanFormatString = "#,##0.00"
-        Me.txtSkontoziel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtSkontoziel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSkontoziel.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSkontoziel.EvrovanOnFocusTextSelected = False
         Me.txtSkontoziel.EvrovanProzentAusgabeAktivieren = False
@@ -601,7 +601,7 @@ Partial Class KISDetailDebitor
         Me.txtZahlziel.EvrovanDataBoundProzentBox = False
         Me.txtZahlziel.EvrovanFormatEnabled = False
         Me.txtZahlziel.EvrovanFormatString = "#,##0.00"
-        Me.txtZahlziel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtZahlziel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtZahlziel.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtZahlziel.EvrovanOnFocusTextSelected = False
         Me.txtZahlziel.EvrovanProzentAusgabeAktivieren = False
@@ -631,7 +631,7 @@ Partial Class KISDetailDebitor
         Me.txtVorgNr.EvrovanDataBoundProzentBox = False
         Me.txtVorgNr.EvrovanFormatEnabled = False
         Me.txtVorgNr.EvrovanFormatString = "#,##0.00"
-        Me.txtVorgNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtVorgNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVorgNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVorgNr.EvrovanOnFocusTextSelected = False
         Me.txtVorgNr.EvrovanProzentAusgabeAktivieren = False
@@ -650,7 +650,7 @@ Partial Class KISDetailDebitor
         Me.txtRechNr.EvrovanDataBoundProzentBox = False
         Me.txtRechNr.EvrovanFormatEnabled = False
         Me.txtRechNr.EvrovanFormatString = "#,##0.00"
-        Me.txtRechNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtRechNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRechNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRechNr.EvrovanOnFocusTextSelected = False
         Me.txtRechNr.EvrovanProzentAusgabeAktivieren = False
@@ -687,7 +687,7 @@ Partial Class KISDetailDebitor
         Me.txtFremdleistung.EvrovanDataBoundProzentBox = False
         Me.txtFremdleistung.EvrovanFormatEnabled = True
         Me.txtFremdleistung.EvrovanFormatString = "#,##0.00"
-        Me.txtFremdleistung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtFremdleistung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFremdleistung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFremdleistung.EvrovanOnFocusTextSelected = False
         Me.txtFremdleistung.EvrovanProzentAusgabeAktivieren = False
@@ -716,7 +716,7 @@ Partial Class KISDetailDebitor
         Me.txtSonderwartung.EvrovanDataBoundProzentBox = False
         Me.txtSonderwartung.EvrovanFormatEnabled = True
         Me.txtSonderwartung.EvrovanFormatString = "#,##0.00"
-        Me.txtSonderwartung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtSonderwartung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSonderwartung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSonderwartung.EvrovanOnFocusTextSelected = False
         Me.txtSonderwartung.EvrovanProzentAusgabeAktivieren = False
@@ -747,7 +747,7 @@ Partial Class KISDetailDebitor
         Me.txtWartung.EvrovanDataBoundProzentBox = False
         Me.txtWartung.EvrovanFormatEnabled = True
         Me.txtWartung.EvrovanFormatString = "#,##0.00"
-        Me.txtWartung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtWartung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtWartung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtWartung.EvrovanOnFocusTextSelected = False
         Me.txtWartung.EvrovanProzentAusgabeAktivieren = False
@@ -776,7 +776,7 @@ Partial Class KISDetailDebitor
         Me.txtLohn.EvrovanDataBoundProzentBox = False
         Me.txtLohn.EvrovanFormatEnabled = True
         Me.txtLohn.EvrovanFormatString = "#,##0.00"
-        Me.txtLohn.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtLohn.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtLohn.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtLohn.EvrovanOnFocusTextSelected = False
         Me.txtLohn.EvrovanProzentAusgabeAktivieren = False
@@ -805,7 +805,7 @@ Partial Class KISDetailDebitor
         Me.txtMaterial.EvrovanDataBoundProzentBox = False
         Me.txtMaterial.EvrovanFormatEnabled = True
         Me.txtMaterial.EvrovanFormatString = "#,##0.00"
-        Me.txtMaterial.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtMaterial.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMaterial.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMaterial.EvrovanOnFocusTextSelected = False
         Me.txtMaterial.EvrovanProzentAusgabeAktivieren = False
@@ -851,7 +851,7 @@ Partial Class KISDetailDebitor
         Me.txtGewährleistung.EvrovanDataBoundProzentBox = False
         Me.txtGewährleistung.EvrovanFormatEnabled = True
         Me.txtGewährleistung.EvrovanFormatString = "#,##0.00"
-        Me.txtGewährleistung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtGewährleistung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtGewährleistung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGewährleistung.EvrovanOnFocusTextSelected = False
         Me.txtGewährleistung.EvrovanProzentAusgabeAktivieren = False
@@ -880,7 +880,7 @@ Partial Class KISDetailDebitor
         Me.txtVertragende.EvrovanDataBoundProzentBox = False
         Me.txtVertragende.EvrovanFormatEnabled = False
         Me.txtVertragende.EvrovanFormatString = "#,##0.00"
-        Me.txtVertragende.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtVertragende.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVertragende.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVertragende.EvrovanOnFocusTextSelected = False
         Me.txtVertragende.EvrovanProzentAusgabeAktivieren = False
@@ -909,7 +909,7 @@ Partial Class KISDetailDebitor
         Me.txtVertragbeginn.EvrovanDataBoundProzentBox = False
         Me.txtVertragbeginn.EvrovanFormatEnabled = False
         Me.txtVertragbeginn.EvrovanFormatString = "#,##0.00"
-        Me.txtVertragbeginn.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtVertragbeginn.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVertragbeginn.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVertragbeginn.EvrovanOnFocusTextSelected = False
         Me.txtVertragbeginn.EvrovanProzentAusgabeAktivieren = False
@@ -938,7 +938,7 @@ Partial Class KISDetailDebitor
         Me.txtBürgschaft.EvrovanDataBoundProzentBox = False
         Me.txtBürgschaft.EvrovanFormatEnabled = True
         Me.txtBürgschaft.EvrovanFormatString = "#,##0.00"
-        Me.txtBürgschaft.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtBürgschaft.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBürgschaft.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBürgschaft.EvrovanOnFocusTextSelected = False
         Me.txtBürgschaft.EvrovanProzentAusgabeAktivieren = False
@@ -998,7 +998,7 @@ Partial Class KISDetailDebitor
         Me.txtRechBetragNetto.EvrovanDataBoundProzentBox = False
         Me.txtRechBetragNetto.EvrovanFormatEnabled = True
         Me.txtRechBetragNetto.EvrovanFormatString = "#,##0.00"
-        Me.txtRechBetragNetto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtRechBetragNetto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRechBetragNetto.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRechBetragNetto.EvrovanOnFocusTextSelected = False
         Me.txtRechBetragNetto.EvrovanProzentAusgabeAktivieren = False
@@ -1027,7 +1027,7 @@ Partial Class KISDetailDebitor
         Me.txtGewährleist.EvrovanDataBoundProzentBox = False
         Me.txtGewährleist.EvrovanFormatEnabled = True
         Me.txtGewährleist.EvrovanFormatString = "#,##0.00"
-        Me.txtGewährleist.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtGewährleist.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtGewährleist.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGewährleist.EvrovanOnFocusTextSelected = False
         Me.txtGewährleist.EvrovanProzentAusgabeAktivieren = False
@@ -1056,7 +1056,7 @@ Partial Class KISDetailDebitor
         Me.txtSicherheit.EvrovanDataBoundProzentBox = False
         Me.txtSicherheit.EvrovanFormatEnabled = True
         Me.txtSicherheit.EvrovanFormatString = "#,##0.00"
-        Me.txtSicherheit.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtSicherheit.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSicherheit.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSicherheit.EvrovanOnFocusTextSelected = False
         Me.txtSicherheit.EvrovanProzentAusgabeAktivieren = False
@@ -1085,7 +1085,7 @@ Partial Class KISDetailDebitor
         Me.txtMahngebühr.EvrovanDataBoundProzentBox = False
         Me.txtMahngebühr.EvrovanFormatEnabled = True
         Me.txtMahngebühr.EvrovanFormatString = "#,##0.00"
-        Me.txtMahngebühr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtMahngebühr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMahngebühr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMahngebühr.EvrovanOnFocusTextSelected = False
         Me.txtMahngebühr.EvrovanProzentAusgabeAktivieren = False
@@ -1131,7 +1131,7 @@ Partial Class KISDetailDebitor
         Me.txtOPBetrag.EvrovanDataBoundProzentBox = False
         Me.txtOPBetrag.EvrovanFormatEnabled = True
         Me.txtOPBetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtOPBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtOPBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtOPBetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtOPBetrag.EvrovanOnFocusTextSelected = False
         Me.txtOPBetrag.EvrovanProzentAusgabeAktivieren = False
@@ -1160,7 +1160,7 @@ Partial Class KISDetailDebitor
         Me.txtZahlbetrag.EvrovanDataBoundProzentBox = False
         Me.txtZahlbetrag.EvrovanFormatEnabled = True
         Me.txtZahlbetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtZahlbetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtZahlbetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtZahlbetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtZahlbetrag.EvrovanOnFocusTextSelected = False
         Me.txtZahlbetrag.EvrovanProzentAusgabeAktivieren = False
@@ -1189,7 +1189,7 @@ Partial Class KISDetailDebitor
         Me.txtGutschrift.EvrovanDataBoundProzentBox = False
         Me.txtGutschrift.EvrovanFormatEnabled = True
         Me.txtGutschrift.EvrovanFormatString = "#,##0.00"
-        Me.txtGutschrift.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtGutschrift.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtGutschrift.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGutschrift.EvrovanOnFocusTextSelected = False
         Me.txtGutschrift.EvrovanProzentAusgabeAktivieren = False
@@ -1218,7 +1218,7 @@ Partial Class KISDetailDebitor
         Me.txtMinderung.EvrovanDataBoundProzentBox = False
         Me.txtMinderung.EvrovanFormatEnabled = True
         Me.txtMinderung.EvrovanFormatString = "#,##0.00"
-        Me.txtMinderung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtMinderung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMinderung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMinderung.EvrovanOnFocusTextSelected = False
         Me.txtMinderung.EvrovanProzentAusgabeAktivieren = False
@@ -1247,7 +1247,7 @@ Partial Class KISDetailDebitor
         Me.txtSkonto.EvrovanDataBoundProzentBox = False
         Me.txtSkonto.EvrovanFormatEnabled = True
         Me.txtSkonto.EvrovanFormatString = "#,##0.00"
-        Me.txtSkonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtSkonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSkonto.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSkonto.EvrovanOnFocusTextSelected = False
         Me.txtSkonto.EvrovanProzentAusgabeAktivieren = False
@@ -1276,7 +1276,7 @@ Partial Class KISDetailDebitor
         Me.txtRechBetrag.EvrovanDataBoundProzentBox = False
         Me.txtRechBetrag.EvrovanFormatEnabled = True
         Me.txtRechBetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtRechBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtRechBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRechBetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRechBetrag.EvrovanOnFocusTextSelected = False
         Me.txtRechBetrag.EvrovanProzentAusgabeAktivieren = False
@@ -1316,7 +1316,7 @@ Partial Class KISDetailDebitor
         Me.txtExtBemerkung.EvrovanDataBoundProzentBox = False
         Me.txtExtBemerkung.EvrovanFormatEnabled = False
         Me.txtExtBemerkung.EvrovanFormatString = "#,##0.00"
-        Me.txtExtBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtExtBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtExtBemerkung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtExtBemerkung.EvrovanOnFocusTextSelected = False
         Me.txtExtBemerkung.EvrovanProzentAusgabeAktivieren = False
@@ -1359,7 +1359,7 @@ Partial Class KISDetailDebitor
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.KISDetails
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.KIS
         Me.Text = "Vorgang"
         CType(Me.bsPositionen, System.ComponentModel.ISupportInitialize).EndInit()
         Me.EvrovanGroupBox2.ResumeLayout(False)

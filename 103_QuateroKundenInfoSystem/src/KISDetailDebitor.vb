@@ -28,7 +28,7 @@ Public Class KISDetailDebitor
 
         Me.MainForm = MainForm
         If Me.MainForm IsNot Nothing Then
-            Me.MainForm.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.KISDetails
+            Me.MainForm.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.KIS
         End If
         Me.KISBaum = KISBaum
 
@@ -79,8 +79,8 @@ Public Class KISDetailDebitor
         ' this table.
         grdBuchungen.DataSource = Me.Debitor.GetBuchungen
         grdBuchungen.Columns("ID").Visible = False
-        grdBuchungen.SetColumnFormat("Betrag", EvrovanDataGridViewColumnFormat.Waehrung)
-        grdBuchungen.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.kurzesDatum)
+        grdBuchungen.SetColumnFormat("Betrag", EvrovanDataGridViewColumnFormat.Betrag)
+        grdBuchungen.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.Datum)
 
         grdBuchungen.Columns("FiBu Konto").HeaderText = "GegenKonto"
         grdBuchungen.Columns("S/H").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter

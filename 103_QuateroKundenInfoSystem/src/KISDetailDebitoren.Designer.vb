@@ -155,11 +155,11 @@ Partial Class KISDetailDebitoren
         EvrovanDataGridViewDefaultColumn26.DisplayIndex = 0
         EvrovanDataGridViewDefaultColumn26.Name = "Sachbearbeiter"
         EvrovanDataGridViewDefaultColumn26.Visible = False
-        Me.grdDebitoren.EvrovanDGVDefaultColumns.AddRange(New Quatero.Controls.EvrovanDataGridViewDefaultColumn() {EvrovanDataGridViewDefaultColumn1, EvrovanDataGridViewDefaultColumn2, EvrovanDataGridViewDefaultColumn3, EvrovanDataGridViewDefaultColumn4, EvrovanDataGridViewDefaultColumn5, EvrovanDataGridViewDefaultColumn6, EvrovanDataGridViewDefaultColumn7, EvrovanDataGridViewDefaultColumn8, EvrovanDataGridViewDefaultColumn9, EvrovanDataGridViewDefaultColumn10, EvrovanDataGridViewDefaultColumn11, EvrovanDataGridViewDefaultColumn12, EvrovanDataGridViewDefaultColumn13, EvrovanDataGridViewDefaultColumn14, EvrovanDataGridViewDefaultColumn15, EvrovanDataGridViewDefaultColumn16, EvrovanDataGridViewDefaultColumn17, EvrovanDataGridViewDefaultColumn18, EvrovanDataGridViewDefaultColumn19, EvrovanDataGridViewDefaultColumn20, EvrovanDataGridViewDefaultColumn21, EvrovanDataGridViewDefaultColumn22, EvrovanDataGridViewDefaultColumn23, EvrovanDataGridViewDefaultColumn24, EvrovanDataGridViewDefaultColumn25, EvrovanDataGridViewDefaultColumn26})
+        Array.ForEach(New Quatero.Controls.EvrovanDataGridViewDefaultColumn() {EvrovanDataGridViewDefaultColumn1, EvrovanDataGridViewDefaultColumn2, EvrovanDataGridViewDefaultColumn3, EvrovanDataGridViewDefaultColumn4, EvrovanDataGridViewDefaultColumn5, EvrovanDataGridViewDefaultColumn6, EvrovanDataGridViewDefaultColumn7, EvrovanDataGridViewDefaultColumn8, EvrovanDataGridViewDefaultColumn9, EvrovanDataGridViewDefaultColumn10, EvrovanDataGridViewDefaultColumn11, EvrovanDataGridViewDefaultColumn12, EvrovanDataGridViewDefaultColumn13, EvrovanDataGridViewDefaultColumn14, EvrovanDataGridViewDefaultColumn15, EvrovanDataGridViewDefaultColumn16, EvrovanDataGridViewDefaultColumn17, EvrovanDataGridViewDefaultColumn18, EvrovanDataGridViewDefaultColumn19, EvrovanDataGridViewDefaultColumn20, EvrovanDataGridViewDefaultColumn21, EvrovanDataGridViewDefaultColumn22, EvrovanDataGridViewDefaultColumn23, EvrovanDataGridViewDefaultColumn24, EvrovanDataGridViewDefaultColumn25, EvrovanDataGridViewDefaultColumn26}, AddressOf Me.grdDebitoren.EvrovanDGVDefaultColumns.Add)
         Me.grdDebitoren.EvrovanDGVEditColumns = Nothing
         Me.grdDebitoren.EvrovanDGVEnableFilter = True
         Me.grdDebitoren.EvrovanDGVRegistryKey = "KISDetailDebitoren_grdDebitoren"
-        Me.grdDebitoren.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Nichts
+        Me.grdDebitoren.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdDebitoren.EvrovanDGVStyle = True
         Me.grdDebitoren.TabIndex = 2
         '
@@ -220,7 +220,7 @@ Partial Class KISDetailDebitoren
         Me.btnDebitorAnzeigen.Location = New System.Drawing.Point(4, 494)
         Me.btnDebitorAnzeigen.Name = "btnDebitorAnzeigen"
         Me.btnDebitorAnzeigen.Size = New System.Drawing.Size(133, 32)
-        Me.btnDebitorAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnDebitorAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnDebitorAnzeigen.EvrovanClickOnEnter = False
         Me.btnDebitorAnzeigen.EvrovanImageKey = "Debitoren"
         Me.btnDebitorAnzeigen.TabIndex = 42
@@ -259,7 +259,7 @@ Partial Class KISDetailDebitoren
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.K_KISDebitoreAnzeigen
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.KIS
         Me.Text = "Debitoren"
         CType(Me.grdDebitoren, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.bNavDebitoren, System.ComponentModel.ISupportInitialize).EndInit()

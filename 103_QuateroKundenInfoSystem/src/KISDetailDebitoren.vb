@@ -17,7 +17,7 @@ Public Class KISDetailDebitoren
     ''' <summary>
     ''' Adresse, die angezeigt werden soll
     ''' </summary>
-    Public Property Adresse() As Adresse Implements IKISDetailForm.Adresse
+    Public Property Adresse() As Adresse
         Get
             Return _Adresse
         End Get
@@ -30,7 +30,7 @@ Public Class KISDetailDebitoren
     ''' <summary>
     ''' Eigenschaft für die Instanz des Hauptforms
     ''' </summary>
-    Public Property MainForm() As IBaumKISMainForm Implements IKISDetailForm.MainForm
+    Public Property MainForm() As IBaumKISMainForm
         Get
             Return _MainForm
         End Get
@@ -43,7 +43,7 @@ Public Class KISDetailDebitoren
     ''' <summary>
     ''' Eigenschaft für die Instanz des KIS-Baums
     ''' </summary>
-    Public Property KISBaum() As KISBaumProvider Implements IKISDetailForm.KISBaum
+    Public Property KISBaum() As KISBaumProvider
         Get
             Return _KISBaum
         End Get
@@ -79,7 +79,7 @@ Public Class KISDetailDebitoren
         Me.MainForm = MainForm
         If Me.MainForm IsNot Nothing Then
             ' When the view is hosted, the main form's help context is switched to this view.
-            Me.MainForm.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.K_KISDebitoreAnzeigen
+            Me.MainForm.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.KIS
         End If
         Me.KISBaum = KISBaum
 
@@ -96,7 +96,7 @@ Public Class KISDetailDebitoren
     ''' Anzeigen der Debitoren im Grid
     ''' </summary>
     ''' <param name="Adr">Adresse, zu der man die Debitoren anzeigen möchte</param>
-    Public Sub ShowKreditoren(ByVal Adr As Adresse) Implements IKISDetailForm.Init
+    Public Sub ShowKreditoren(ByVal Adr As Adresse)
         ' A missing address leaves the previous address and grid contents unchanged.
         If Adr Is Nothing Then
             Exit Sub
@@ -128,20 +128,20 @@ Public Class KISDetailDebitoren
         grdDebitoren.SetColumnFormat("MahnDatum", EvrovanDataGridViewColumnFormat.Datum)
         ' These column names must match the columns of the table from GetDebitorenListe. The
         ' footer totals below use the same amount columns.
-        grdDebitoren.SetColumnFormat("Nettobetrag", EvrovanDataGridViewColumnFormat.Ganzzahl_Betraege)
-        grdDebitoren.SetColumnFormat("USTBetrag", EvrovanDataGridViewColumnFormat.Ganzzahl_Betraege)
-        grdDebitoren.SetColumnFormat("Bruttobetrag", EvrovanDataGridViewColumnFormat.Ganzzahl_Betraege)
-        grdDebitoren.SetColumnFormat("ZahlungGebucht", EvrovanDataGridViewColumnFormat.Ganzzahl_Betraege)
-        grdDebitoren.SetColumnFormat("SkontoGebucht", EvrovanDataGridViewColumnFormat.Ganzzahl_Betraege)
-        grdDebitoren.SetColumnFormat("MinderungGebucht", EvrovanDataGridViewColumnFormat.Ganzzahl_Betraege)
-        grdDebitoren.SetColumnFormat("SicherheitGebucht", EvrovanDataGridViewColumnFormat.Ganzzahl_Betraege)
-        grdDebitoren.SetColumnFormat("MahngebührGebucht", EvrovanDataGridViewColumnFormat.Ganzzahl_Betraege)
-        grdDebitoren.SetColumnFormat("OPBetrag", EvrovanDataGridViewColumnFormat.Ganzzahl_Betraege)
-        grdDebitoren.SetColumnFormat("Material", EvrovanDataGridViewColumnFormat.Ganzzahl_Betraege)
-        grdDebitoren.SetColumnFormat("Lohn", EvrovanDataGridViewColumnFormat.Ganzzahl_Betraege)
-        grdDebitoren.SetColumnFormat("Wartung", EvrovanDataGridViewColumnFormat.Ganzzahl_Betraege)
-        grdDebitoren.SetColumnFormat("Sonderwartung", EvrovanDataGridViewColumnFormat.Ganzzahl_Betraege)
-        grdDebitoren.SetColumnFormat("Fremdleistung", EvrovanDataGridViewColumnFormat.Ganzzahl_Betraege)
+        grdDebitoren.SetColumnFormat("Nettobetrag", EvrovanDataGridViewColumnFormat.Betrag)
+        grdDebitoren.SetColumnFormat("USTBetrag", EvrovanDataGridViewColumnFormat.Betrag)
+        grdDebitoren.SetColumnFormat("Bruttobetrag", EvrovanDataGridViewColumnFormat.Betrag)
+        grdDebitoren.SetColumnFormat("ZahlungGebucht", EvrovanDataGridViewColumnFormat.Betrag)
+        grdDebitoren.SetColumnFormat("SkontoGebucht", EvrovanDataGridViewColumnFormat.Betrag)
+        grdDebitoren.SetColumnFormat("MinderungGebucht", EvrovanDataGridViewColumnFormat.Betrag)
+        grdDebitoren.SetColumnFormat("SicherheitGebucht", EvrovanDataGridViewColumnFormat.Betrag)
+        grdDebitoren.SetColumnFormat("MahngebührGebucht", EvrovanDataGridViewColumnFormat.Betrag)
+        grdDebitoren.SetColumnFormat("OPBetrag", EvrovanDataGridViewColumnFormat.Betrag)
+        grdDebitoren.SetColumnFormat("Material", EvrovanDataGridViewColumnFormat.Betrag)
+        grdDebitoren.SetColumnFormat("Lohn", EvrovanDataGridViewColumnFormat.Betrag)
+        grdDebitoren.SetColumnFormat("Wartung", EvrovanDataGridViewColumnFormat.Betrag)
+        grdDebitoren.SetColumnFormat("Sonderwartung", EvrovanDataGridViewColumnFormat.Betrag)
+        grdDebitoren.SetColumnFormat("Fremdleistung", EvrovanDataGridViewColumnFormat.Betrag)
 
         ' BindingSource an die Navigationsleiste binden
         bNavDebitoren.BindingSource = bsDebitoren

@@ -11,7 +11,7 @@ Public Class KISDetailInfo
     Private _KISBaum As KISBaumProvider
     Private _CurrentAnzeigeAdressForm As Object
 
-    Public Property Adresse As Adresse Implements IKISDetailForm.Adresse
+    Public Property Adresse As Adresse
         Get
             Return _Adresse
         End Get
@@ -52,7 +52,7 @@ Public Class KISDetailInfo
         Me.MainForm = MainForm
         If Me.MainForm IsNot Nothing Then
             ' Gives the main form the same help context as this pane's designer setting.
-            Me.MainForm.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs._040105x
+            Me.MainForm.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.KIS
         End If
         Me.KISBaum = KISBaum
 

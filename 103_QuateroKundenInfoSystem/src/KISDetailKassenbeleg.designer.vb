@@ -88,7 +88,7 @@ Partial Class KISDetailKassenbeleg
         Me.txtDatum.EvrovanDataBoundProzentBox = False
         Me.txtDatum.EvrovanFormatEnabled = False
         Me.txtDatum.EvrovanFormatString = "#,##0.00"
-        Me.txtDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.UserDefined
+        Me.txtDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DateValue
         Me.txtDatum.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtDatum.EvrovanOnFocusTextSelected = False
         Me.txtDatum.EvrovanProzentAusgabeAktivieren = False
@@ -245,7 +245,7 @@ Partial Class KISDetailKassenbeleg
         Me.grdPositionen.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn13)
         Me.grdPositionen.EvrovanDGVEditColumns = Nothing
         Me.grdPositionen.EvrovanDGVRegistryKey = "KISDetailKassenbeleg_grdPositionen"
-        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.DisplayOrder
+        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.grdPositionen.EvrovanDGVStyle = True
         Me.grdPositionen.TabIndex = 3
         '
@@ -277,7 +277,7 @@ Partial Class KISDetailKassenbeleg
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.KIS2400_Kassenbeleg
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.KIS
         Me.Text = "Vorgang"
         CType(Me.bsPositionen, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox1.ResumeLayout(False)

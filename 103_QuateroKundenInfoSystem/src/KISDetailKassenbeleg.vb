@@ -28,7 +28,7 @@ Public Class KISDetailKassenbeleg
         InitializeComponent()
         Me.MainForm = MainForm
         If Me.MainForm IsNot Nothing Then
-            Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.KIS2400_Kassenbeleg
+            Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.KIS
         End If
 
         Me.KISBaum = KISBaum
@@ -68,8 +68,8 @@ Public Class KISDetailKassenbeleg
 
         ' Formatting runs after binding because the columns only exist once the positions are
         ' bound; a missing "Menge" column makes the alignment lines fail.
-        grdPositionen.SetColumnFormat("VK", EvrovanColumnFormatKlasse.ePreisFormat)
-        grdPositionen.SetColumnFormat("Rabatt", EvrovanColumnFormatKlasse.eStandardProzentFormat)
+        grdPositionen.SetColumnFormat("VK", EvrovanDataGridViewColumnFormat.Betrag)
+        grdPositionen.SetColumnFormat("Rabatt", EvrovanDataGridViewColumnFormat.Prozent)
 
         grdPositionen.Columns("Menge").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
         grdPositionen.Columns("Menge").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter

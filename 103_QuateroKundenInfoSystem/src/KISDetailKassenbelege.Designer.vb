@@ -80,7 +80,7 @@ Partial Class KISDetailKassenbelege
         Me.grdKassenbelege.EvrovanDGVEditColumns = Nothing
         Me.grdKassenbelege.EvrovanDGVEnableFilter = True
         Me.grdKassenbelege.EvrovanDGVRegistryKey = "KISDetailKassenbelege_grdKassenbelege"
-        Me.grdKassenbelege.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdKassenbelege.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdKassenbelege.EvrovanDGVStyle = True
         Me.grdKassenbelege.TabIndex = 2
         '
@@ -148,7 +148,7 @@ Partial Class KISDetailKassenbelege
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.KIS_Details_Kassenbelege
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.KIS
         Me.Text = "Kassenbelege"
         CType(Me.grdKassenbelege, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.bNavKassenbelege, System.ComponentModel.ISupportInitialize).EndInit()

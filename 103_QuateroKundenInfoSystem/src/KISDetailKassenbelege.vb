@@ -28,7 +28,7 @@ Public Class KISDetailKassenbelege
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
         Me.MainForm = MainForm
         If Me.MainForm IsNot Nothing Then
-            Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.KIS_Details_Kassenbelege
+            Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.KIS
         End If
         Me.KISBaum = KISBaum
         Me.EvrovanFormMouseDownEnabled = True
@@ -52,8 +52,8 @@ Public Class KISDetailKassenbelege
         grdKassenbelege.DataSource = Nothing
         grdKassenbelege.DataSource = bsKassenbelege
         ' Column formats are set after binding, when the named columns exist.
-        grdKassenbelege.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.Date_Standard)
-        grdKassenbelege.SetColumnFormat("ZahlungsBetrag", EvrovanDataGridViewColumnFormat.Decimal_3Stellen)
+        grdKassenbelege.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.Datum)
+        grdKassenbelege.SetColumnFormat("ZahlungsBetrag", EvrovanDataGridViewColumnFormat.Betrag)
         bNavKassenbelege.BindingSource = bsKassenbelege
         grdKassenbelege.Focus()
 

@@ -188,7 +188,7 @@ Partial Class KISDetailKreditor
         Me.grdBuchungen.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn19)
         Me.grdBuchungen.EvrovanDGVEditColumns = Nothing
         Me.grdBuchungen.EvrovanDGVRegistryKey = "KISDetailKreditor_grdBuchungen"
-        Me.grdBuchungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Nein
+        Me.grdBuchungen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdBuchungen.EvrovanDGVStyle = True
         Me.grdBuchungen.TabIndex = 3
         '
@@ -200,7 +200,7 @@ Partial Class KISDetailKreditor
         Me.btnKreditorAnzeigen.Location = New System.Drawing.Point(9, 526)
         Me.btnKreditorAnzeigen.Name = "btnKreditorAnzeigen"
         Me.btnKreditorAnzeigen.Size = New System.Drawing.Size(133, 32)
-        Me.btnKreditorAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnKreditorAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnKreditorAnzeigen.EvrovanClickOnEnter = False
         Me.btnKreditorAnzeigen.EvrovanImageKey = "Kreditoren"
         Me.btnKreditorAnzeigen.TabIndex = 40
@@ -253,7 +253,7 @@ Partial Class KISDetailKreditor
         Me.txtKommission.EvrovanDataBoundProzentBox = False
         Me.txtKommission.EvrovanFormatEnabled = False
         Me.txtKommission.EvrovanFormatString = "#,##0.00"
-        Me.txtKommission.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardZahl
+        Me.txtKommission.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtKommission.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtKommission.EvrovanOnFocusTextSelected = False
         Me.txtKommission.EvrovanProzentAusgabeAktivieren = False
@@ -280,7 +280,7 @@ Partial Class KISDetailKreditor
         Me.txtSkontoSatzBetrag.EvrovanDataBoundProzentBox = False
         Me.txtSkontoSatzBetrag.EvrovanFormatEnabled = True
         Me.txtSkontoSatzBetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtSkontoSatzBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardZahl
+        Me.txtSkontoSatzBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSkontoSatzBetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSkontoSatzBetrag.EvrovanOnFocusTextSelected = False
         Me.txtSkontoSatzBetrag.EvrovanProzentAusgabeAktivieren = False
@@ -309,7 +309,7 @@ Partial Class KISDetailKreditor
         Me.txtSkontoSatz.EvrovanDataBoundProzentBox = False
         Me.txtSkontoSatz.EvrovanFormatEnabled = False
         Me.txtSkontoSatz.EvrovanFormatString = "#,##0.00"
-        Me.txtSkontoSatz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardZahl
+        Me.txtSkontoSatz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSkontoSatz.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSkontoSatz.EvrovanOnFocusTextSelected = False
         Me.txtSkontoSatz.EvrovanProzentAusgabeAktivieren = False
@@ -377,7 +377,7 @@ Partial Class KISDetailKreditor
         Me.txtKST.EvrovanDataBoundProzentBox = False
         Me.txtKST.EvrovanFormatEnabled = False
         Me.txtKST.EvrovanFormatString = "#,##0.00"
-        Me.txtKST.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardZahl
+        Me.txtKST.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtKST.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtKST.EvrovanOnFocusTextSelected = False
         Me.txtKST.EvrovanProzentAusgabeAktivieren = False
@@ -396,7 +396,7 @@ Partial Class KISDetailKreditor
         Me.txtSachbearbeiter.EvrovanDataBoundProzentBox = False
         Me.txtSachbearbeiter.EvrovanFormatEnabled = False
         Me.txtSachbearbeiter.EvrovanFormatString = "#,##0.00"
-        Me.txtSachbearbeiter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardZahl
+        Me.txtSachbearbeiter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSachbearbeiter.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSachbearbeiter.EvrovanOnFocusTextSelected = False
         Me.txtSachbearbeiter.EvrovanProzentAusgabeAktivieren = False
@@ -442,7 +442,7 @@ Partial Class KISDetailKreditor
         Me.txtSkontoziel.EvrovanDataBoundProzentBox = False
         Me.txtSkontoziel.EvrovanFormatEnabled = False
         Me.txtSkontoziel.EvrovanFormatString = "#,##0.00"
-        Me.txtSkontoziel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardZahl
+        Me.txtSkontoziel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSkontoziel.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSkontoziel.EvrovanOnFocusTextSelected = False
         Me.txtSkontoziel.EvrovanProzentAusgabeAktivieren = False
@@ -516,7 +516,7 @@ Partial Class KISDetailKreditor
         Me.txtZahlziel.EvrovanDataBoundProzentBox = False
         Me.txtZahlziel.EvrovanFormatEnabled = False
         Me.txtZahlziel.EvrovanFormatString = "#,##0.00"
-        Me.txtZahlziel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardZahl
+        Me.txtZahlziel.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtZahlziel.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtZahlziel.EvrovanOnFocusTextSelected = False
         Me.txtZahlziel.EvrovanProzentAusgabeAktivieren = False
@@ -546,7 +546,7 @@ Partial Class KISDetailKreditor
         Me.txtBelegNr.EvrovanDataBoundProzentBox = False
         Me.txtBelegNr.EvrovanFormatEnabled = False
         Me.txtBelegNr.EvrovanFormatString = "#,##0.00"
-        Me.txtBelegNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardZahl
+        Me.txtBelegNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBelegNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBelegNr.EvrovanOnFocusTextSelected = False
         Me.txtBelegNr.EvrovanProzentAusgabeAktivieren = False
@@ -565,7 +565,7 @@ Partial Class KISDetailKreditor
         Me.txtRechNr.EvrovanDataBoundProzentBox = False
         Me.txtRechNr.EvrovanFormatEnabled = False
         Me.txtRechNr.EvrovanFormatString = "#,##0.00"
-        Me.txtRechNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardZahl
+        Me.txtRechNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRechNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRechNr.EvrovanOnFocusTextSelected = False
         Me.txtRechNr.EvrovanProzentAusgabeAktivieren = False
@@ -598,7 +598,7 @@ Partial Class KISDetailKreditor
         Me.txtDruckwährung.EvrovanDataBoundProzentBox = False
         Me.txtDruckwährung.EvrovanFormatEnabled = False
         Me.txtDruckwährung.EvrovanFormatString = "#,##0.00"
-        Me.txtDruckwährung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardZahl
+        Me.txtDruckwährung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtDruckwährung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtDruckwährung.EvrovanOnFocusTextSelected = False
         Me.txtDruckwährung.EvrovanProzentAusgabeAktivieren = False
@@ -617,7 +617,7 @@ Partial Class KISDetailKreditor
         Me.txtUstSatz.EvrovanDataBoundProzentBox = False
         Me.txtUstSatz.EvrovanFormatEnabled = True
         Me.txtUstSatz.EvrovanFormatString = "#,##0.00"
-        Me.txtUstSatz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardZahl
+        Me.txtUstSatz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUstSatz.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtUstSatz.EvrovanOnFocusTextSelected = False
         Me.txtUstSatz.EvrovanProzentAusgabeAktivieren = False
@@ -676,7 +676,7 @@ Partial Class KISDetailKreditor
         Me.txtFiBuKonto.EvrovanDataBoundProzentBox = False
         Me.txtFiBuKonto.EvrovanFormatEnabled = False
         Me.txtFiBuKonto.EvrovanFormatString = "#,##0.00"
-        Me.txtFiBuKonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardZahl
+        Me.txtFiBuKonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFiBuKonto.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFiBuKonto.EvrovanOnFocusTextSelected = False
         Me.txtFiBuKonto.EvrovanProzentAusgabeAktivieren = False
@@ -748,7 +748,7 @@ Partial Class KISDetailKreditor
         Me.txtRechBetragNetto.EvrovanDataBoundProzentBox = False
         Me.txtRechBetragNetto.EvrovanFormatEnabled = True
         Me.txtRechBetragNetto.EvrovanFormatString = "#,##0.00"
-        Me.txtRechBetragNetto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardZahl
+        Me.txtRechBetragNetto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRechBetragNetto.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRechBetragNetto.EvrovanOnFocusTextSelected = False
         Me.txtRechBetragNetto.EvrovanProzentAusgabeAktivieren = False
@@ -794,7 +794,7 @@ Partial Class KISDetailKreditor
         Me.txtOPBetrag.EvrovanDataBoundProzentBox = False
         Me.txtOPBetrag.EvrovanFormatEnabled = True
         Me.txtOPBetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtOPBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardZahl
+        Me.txtOPBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtOPBetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtOPBetrag.EvrovanOnFocusTextSelected = False
         Me.txtOPBetrag.EvrovanProzentAusgabeAktivieren = False
@@ -823,7 +823,7 @@ Partial Class KISDetailKreditor
         Me.txtZahlbetrag.EvrovanDataBoundProzentBox = False
         Me.txtZahlbetrag.EvrovanFormatEnabled = True
         Me.txtZahlbetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtZahlbetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardZahl
+        Me.txtZahlbetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtZahlbetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtZahlbetrag.EvrovanOnFocusTextSelected = False
         Me.txtZahlbetrag.EvrovanProzentAusgabeAktivieren = False
@@ -852,7 +852,7 @@ Partial Class KISDetailKreditor
         Me.txtGutschrift.EvrovanDataBoundProzentBox = False
         Me.txtGutschrift.EvrovanFormatEnabled = True
         Me.txtGutschrift.EvrovanFormatString = "#,##0.00"
-        Me.txtGutschrift.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardZahl
+        Me.txtGutschrift.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtGutschrift.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGutschrift.EvrovanOnFocusTextSelected = False
         Me.txtGutschrift.EvrovanProzentAusgabeAktivieren = False
@@ -881,7 +881,7 @@ Partial Class KISDetailKreditor
         Me.txtMinderung.EvrovanDataBoundProzentBox = False
         Me.txtMinderung.EvrovanFormatEnabled = True
         Me.txtMinderung.EvrovanFormatString = "#,##0.00"
-        Me.txtMinderung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardZahl
+        Me.txtMinderung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMinderung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMinderung.EvrovanOnFocusTextSelected = False
         Me.txtMinderung.EvrovanProzentAusgabeAktivieren = False
@@ -910,7 +910,7 @@ Partial Class KISDetailKreditor
         Me.txtSkonto.EvrovanDataBoundProzentBox = False
         Me.txtSkonto.EvrovanFormatEnabled = True
         Me.txtSkonto.EvrovanFormatString = "#,##0.00"
-        Me.txtSkonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardZahl
+        Me.txtSkonto.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSkonto.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSkonto.EvrovanOnFocusTextSelected = False
         Me.txtSkonto.EvrovanProzentAusgabeAktivieren = False
@@ -939,7 +939,7 @@ Partial Class KISDetailKreditor
         Me.txtRechBetrag.EvrovanDataBoundProzentBox = False
         Me.txtRechBetrag.EvrovanFormatEnabled = True
         Me.txtRechBetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtRechBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardZahl
+        Me.txtRechBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRechBetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRechBetrag.EvrovanOnFocusTextSelected = False
         Me.txtRechBetrag.EvrovanProzentAusgabeAktivieren = False
@@ -991,7 +991,7 @@ Partial Class KISDetailKreditor
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.kis_detail_kreditor
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.KIS
         Me.Text = "Vorgang"
         CType(Me.bsPositionen, System.ComponentModel.ISupportInitialize).EndInit()
         Me.EvrovanGroupBox2.ResumeLayout(False)

@@ -28,7 +28,7 @@ Public Class KISDetailKreditor
         Me.MainForm = MainForm
         If Me.MainForm IsNot Nothing Then
             ' The help context is also set on the main form that hosts this detail view.
-            Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.kis_detail_kreditor
+            Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.KIS
         End If
         Me.KISBaum = KISBaum
 
@@ -78,7 +78,7 @@ Public Class KISDetailKreditor
         ' and this line throws.
         Me.grdBuchungen.Columns("ID").Visible = False
         Me.grdBuchungen.Columns("VorgNr").Visible = False
-        Me.grdBuchungen.SetColumnFormat("Betrag", EvrovanDataGridViewColumnFormat.RechtsZahl)
+        Me.grdBuchungen.SetColumnFormat("Betrag", EvrovanDataGridViewColumnFormat.Betrag)
         Me.grdBuchungen.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.Datum)
         Me.grdBuchungen.Columns("FiBu Konto").HeaderText = "GegenKonto"
         Me.grdBuchungen.Columns("S/H").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter

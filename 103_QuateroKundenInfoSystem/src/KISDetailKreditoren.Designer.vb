@@ -133,7 +133,7 @@ Partial Class KISDetailKreditoren
         Me.grdKreditoren.EvrovanDGVEditColumns = Nothing
         Me.grdKreditoren.EvrovanDGVEnableFilter = True
         Me.grdKreditoren.EvrovanDGVRegistryKey = "KISDetailKreditoren_grdKreditoren"
-        Me.grdKreditoren.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdKreditoren.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdKreditoren.EvrovanDGVStyle = True
         Me.grdKreditoren.TabIndex = 2
         '
@@ -180,7 +180,7 @@ Partial Class KISDetailKreditoren
         Me.btnKreditorAnzeigen.Location = New System.Drawing.Point(4, 493)
         Me.btnKreditorAnzeigen.Name = "btnKreditorAnzeigen"
         Me.btnKreditorAnzeigen.Size = New System.Drawing.Size(128, 32)
-        Me.btnKreditorAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnKreditorAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnKreditorAnzeigen.EvrovanClickOnEnter = False
         Me.btnKreditorAnzeigen.EvrovanImageKey = "Kreditoren"
         Me.btnKreditorAnzeigen.TabIndex = 40
@@ -233,7 +233,7 @@ Partial Class KISDetailKreditoren
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.KIS_Detail_Kreditoren
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.KIS
         Me.Text = "Kreditoren"
         CType(Me.grdKreditoren, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.bNavKreditoren, System.ComponentModel.ISupportInitialize).EndInit()

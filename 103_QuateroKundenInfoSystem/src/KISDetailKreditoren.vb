@@ -11,10 +11,10 @@ Public Class KISDetailKreditoren
     Implements IKISDetailForm
 
 #Region "Properties"
-    Public Property Adresse As Adresse Implements IKISDetailForm.Adresse
+    Public Property Adresse As Adresse
 
-    Public Property MainForm As IBaumKISMainForm Implements IKISDetailForm.MainForm
-    Public Property KISBaum As KISBaumProvider Implements IKISDetailForm.KISBaum
+    Public Property MainForm As IBaumKISMainForm
+    Public Property KISBaum As KISBaumProvider
 #End Region
 
 #Region "Konstruktoren"
@@ -30,7 +30,7 @@ Public Class KISDetailKreditoren
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
         'Die zugehörige Eigenschaft auch setzen
         Me.MainForm = MainForm
-        If Me.MainForm IsNot Nothing Then Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.KIS_Detail_Kreditoren
+        If Me.MainForm IsNot Nothing Then Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.KIS
         Me.KISBaum = KISBaum
 
         EvrovanFormMouseDownEnabled = True
@@ -39,7 +39,7 @@ Public Class KISDetailKreditoren
 
 #End Region
 
-    Public Sub ShowKreditoren(Adr As Adresse) Implements IKISDetailForm.ShowAll
+    Public Sub ShowKreditoren(Adr As Adresse)
         ' Nothing is ignored and the previous list stays.
         If Adr Is Nothing Then Return
 
@@ -61,13 +61,13 @@ Public Class KISDetailKreditoren
 
         grdKreditoren.SetColumnFormat("RechDatum", EvrovanDataGridViewColumnFormat.Datum)
         grdKreditoren.SetColumnFormat("ValutaDatum", EvrovanDataGridViewColumnFormat.Datum)
-        grdKreditoren.SetColumnFormat("Nettobetrag", EvrovanDataGridViewColumnFormat.Waehrung)
-        grdKreditoren.SetColumnFormat("USTBetrag", EvrovanDataGridViewColumnFormat.Waehrung)
-        grdKreditoren.SetColumnFormat("Bruttobetrag", EvrovanDataGridViewColumnFormat.Waehrung)
-        grdKreditoren.SetColumnFormat("ZahlungGebucht", EvrovanDataGridViewColumnFormat.Waehrung)
-        grdKreditoren.SetColumnFormat("SkontoGebucht", EvrovanDataGridViewColumnFormat.Waehrung)
-        grdKreditoren.SetColumnFormat("MinderungGebucht", EvrovanDataGridViewColumnFormat.Waehrung)
-        grdKreditoren.SetColumnFormat("OPBetrag", EvrovanDataGridViewColumnFormat.Waehrung)
+        grdKreditoren.SetColumnFormat("Nettobetrag", EvrovanDataGridViewColumnFormat.Betrag)
+        grdKreditoren.SetColumnFormat("USTBetrag", EvrovanDataGridViewColumnFormat.Betrag)
+        grdKreditoren.SetColumnFormat("Bruttobetrag", EvrovanDataGridViewColumnFormat.Betrag)
+        grdKreditoren.SetColumnFormat("ZahlungGebucht", EvrovanDataGridViewColumnFormat.Betrag)
+        grdKreditoren.SetColumnFormat("SkontoGebucht", EvrovanDataGridViewColumnFormat.Betrag)
+        grdKreditoren.SetColumnFormat("MinderungGebucht", EvrovanDataGridViewColumnFormat.Betrag)
+        grdKreditoren.SetColumnFormat("OPBetrag", EvrovanDataGridViewColumnFormat.Betrag)
 
         bNavKreditoren.BindingSource = bsKreditoren
 

@@ -84,7 +84,7 @@ Partial Class KISDetailPreisspiegelVorgänge
         Me.grdVorgänge.EvrovanDGVEditColumns = Nothing
         Me.grdVorgänge.EvrovanDGVEnableFilter = True
         Me.grdVorgänge.EvrovanDGVRegistryKey = "KISDetailPreisspiegelVorgänge_grdVorgänge"
-        Me.grdVorgänge.EvrovanDGVSaveOption = Controls.EvrovanDataGridViewSaveOption.[Nothing]
+        Me.grdVorgänge.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdVorgänge.EvrovanDGVStyle = True
         Me.grdVorgänge.TabIndex = 2
         '
@@ -155,7 +155,7 @@ Partial Class KISDetailPreisspiegelVorgänge
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.KIS_Detail_PreisspiegelVorgänge
+        Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.KIS
         Me.Text = "Preisspiegel Vorgänge"
         CType(Me.grdVorgänge, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.bNavVorgänge, System.ComponentModel.ISupportInitialize).EndInit()

@@ -8,11 +8,11 @@ Public Class KISDetailPreisspiegelVorgänge
     ''' <summary>
     ''' Adresse  
     ''' </summary>
-    Public Property Adresse As Adressen.Allgemein.Adresse Implements IKISDetailForm.Adresse
+    Public Property Adresse As Adressen.Allgemein.Adresse
     ''' <summary>
     ''' Zugriff auf die zugehörende MainForm
     ''' </summary>
-    Public Property MainForm As Allgemein.IBaumKISMainForm Implements IKISDetailForm.MainForm
+    Public Property MainForm As Allgemein.IBaumKISMainForm
 
     ''' <summary>
     ''' Zugriff auf die KISBaum Steuerung
@@ -33,7 +33,7 @@ Public Class KISDetailPreisspiegelVorgänge
         InitializeComponent()
         Me.MainForm = MainForm
         If Me.MainForm IsNot Nothing Then
-            Me.MainForm.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.KIS_Detail_PreisspiegelVorgänge
+            Me.MainForm.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.KIS
         End If
         Me.KISBaum = KISBaum
         Me.EvrovanFormMouseDownEnabled = True
@@ -61,7 +61,7 @@ Public Class KISDetailPreisspiegelVorgänge
         grdVorgänge.DataSource = Nothing
         grdVorgänge.DataSource = bsVorgänge
         ' The Datum column exists only after binding, so the format is applied here.
-        grdVorgänge.SetColumnFormat("Datum", Controls.EvrovanDataGridViewColumnFormat.Datum)
+        grdVorgänge.SetColumnFormat("Datum", Quatero.Controls.EvrovanDataGridViewColumnFormat.Datum)
 
         bNavVorgänge.BindingSource = bsVorgänge
         grdVorgänge.Focus()

@@ -105,7 +105,7 @@ Partial Class KISDetailProjekt
         Me.txtInfo.EvrovanDataBoundProzentBox = False
         Me.txtInfo.EvrovanFormatEnabled = False
         Me.txtInfo.EvrovanFormatString = "#,##0.00"
-        Me.txtInfo.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Allgemein
+        Me.txtInfo.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtInfo.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtInfo.EvrovanOnFocusTextSelected = False
         Me.txtInfo.EvrovanProzentAusgabeAktivieren = False
@@ -133,7 +133,7 @@ Partial Class KISDetailProjekt
         Me.txtDatum.EvrovanDataBoundProzentBox = False
         Me.txtDatum.EvrovanFormatEnabled = False
         Me.txtDatum.EvrovanFormatString = "#,##0.00"
-        Me.txtDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Allgemein
+        Me.txtDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtDatum.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtDatum.EvrovanOnFocusTextSelected = False
         Me.txtDatum.EvrovanProzentAusgabeAktivieren = False
@@ -150,7 +150,7 @@ Partial Class KISDetailProjekt
         Me.btnDatenBilder.Location = New System.Drawing.Point(141, 554)
         Me.btnDatenBilder.Name = "btnDatenBilder"
         Me.btnDatenBilder.Size = New System.Drawing.Size(123, 32)
-        Me.btnDatenBilder.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnDatenBilder.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnDatenBilder.EvrovanClickOnEnter = False
         Me.btnDatenBilder.EvrovanImageKey = "Dokumente"
         Me.btnDatenBilder.TabIndex = 46
@@ -341,7 +341,7 @@ Partial Class KISDetailProjekt
         Me.grdPositionen.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn14)
         Me.grdPositionen.EvrovanDGVEditColumns = Nothing
         Me.grdPositionen.EvrovanDGVRegistryKey = "KISDetailProjekt_grdPositionen"
-        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Complete
+        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdPositionen.EvrovanDGVStyle = True
         Me.grdPositionen.TabIndex = 3
         '
@@ -353,7 +353,7 @@ Partial Class KISDetailProjekt
         Me.btnProjektAnzeigen.Location = New System.Drawing.Point(9, 554)
         Me.btnProjektAnzeigen.Name = "btnProjektAnzeigen"
         Me.btnProjektAnzeigen.Size = New System.Drawing.Size(126, 32)
-        Me.btnProjektAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnProjektAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnProjektAnzeigen.EvrovanClickOnEnter = False
         Me.btnProjektAnzeigen.EvrovanImageKey = "Projektauftrag"
         Me.btnProjektAnzeigen.TabIndex = 40
@@ -400,7 +400,7 @@ Partial Class KISDetailProjekt
         Me.grdVorgangsarten.EvrovanDGVColsNotInvisible = Nothing
         Me.grdVorgangsarten.EvrovanDGVEditColumns = Nothing
         Me.grdVorgangsarten.EvrovanDGVRegistryKey = "KISDetailProjekt_grdVorgangsarten"
-        Me.grdVorgangsarten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Width
+        Me.grdVorgangsarten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidth
         Me.grdVorgangsarten.EvrovanDGVStyle = True
         Me.grdVorgangsarten.TabIndex = 3
         '
@@ -435,7 +435,7 @@ Partial Class KISDetailProjekt
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.KIS_Projekt
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.KIS
         Me.Text = "Vorgang"
         CType(Me.bsPositionen, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox1.ResumeLayout(False)

@@ -23,7 +23,7 @@ Public Class KISDetailProjekt
         InitializeComponent()
         Me.MainForm = MainForm
         If Me.MainForm IsNot Nothing Then
-            Me.MainForm.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.KIS_Projekt
+            Me.MainForm.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.KIS
         End If
         Me.KISBaum = KISBaum
 
@@ -35,7 +35,7 @@ Public Class KISDetailProjekt
     Private Sub KISDetailProjekt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
     End Sub
 
-    Public Sub ShowProjekt(ByVal Projekt As KISProjektauftrag) Implements IKISDetailForm.ShowProjekt
+    Public Sub ShowProjekt(ByVal Projekt As KISProjektauftrag)
         ' With no project or no order number, the form keeps whatever it showed before.
         If Projekt Is Nothing Then Return
 
@@ -68,7 +68,7 @@ Public Class KISDetailProjekt
 
         grdPositionen.SetColumnFormat("EK", EvrovanDataGridViewColumnFormat.Betrag)
         grdPositionen.SetColumnFormat("VK", EvrovanDataGridViewColumnFormat.Betrag)
-        grdPositionen.SetColumnFormat("Rabatt", EvrovanDataGridViewColumnFormat.Prozentsatz)
+        grdPositionen.SetColumnFormat("Rabatt", EvrovanDataGridViewColumnFormat.Prozent)
 
         grdPositionen.Columns("Menge").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
         grdPositionen.Columns("Menge").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter

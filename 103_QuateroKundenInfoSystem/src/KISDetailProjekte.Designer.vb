@@ -97,7 +97,7 @@ Partial Class KISDetailProjekte
         Me.btnProjektAnzeigen.Location = New System.Drawing.Point(503, 22)
         Me.btnProjektAnzeigen.Name = "btnProjektAnzeigen"
         Me.btnProjektAnzeigen.Size = New System.Drawing.Size(126, 32)
-        Me.btnProjektAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnProjektAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnProjektAnzeigen.EvrovanClickOnEnter = False
         Me.btnProjektAnzeigen.EvrovanImageKey = "Projektauftrag"
         Me.btnProjektAnzeigen.TabIndex = 80
@@ -116,7 +116,7 @@ Partial Class KISDetailProjekte
         Me.txtBemerkungBaustelle.EvrovanDataBoundProzentBox = False
         Me.txtBemerkungBaustelle.EvrovanFormatEnabled = False
         Me.txtBemerkungBaustelle.EvrovanFormatString = "#,##0.00"
-        Me.txtBemerkungBaustelle.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NumericFormatValue
+        Me.txtBemerkungBaustelle.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBemerkungBaustelle.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtBemerkungBaustelle.EvrovanOnFocusTextSelected = False
         Me.txtBemerkungBaustelle.EvrovanProzentAusgabeAktivieren = False
@@ -137,7 +137,7 @@ Partial Class KISDetailProjekte
         Me.txtBemerkung.EvrovanDataBoundProzentBox = False
         Me.txtBemerkung.EvrovanFormatEnabled = False
         Me.txtBemerkung.EvrovanFormatString = "#,##0.00"
-        Me.txtBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NumericFormatValue
+        Me.txtBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBemerkung.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtBemerkung.EvrovanOnFocusTextSelected = False
         Me.txtBemerkung.EvrovanProzentAusgabeAktivieren = False
@@ -158,7 +158,7 @@ Partial Class KISDetailProjekte
         Me.txtArbeitsstelle.EvrovanDataBoundProzentBox = False
         Me.txtArbeitsstelle.EvrovanFormatEnabled = False
         Me.txtArbeitsstelle.EvrovanFormatString = "#,##0.00"
-        Me.txtArbeitsstelle.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NumericFormatValue
+        Me.txtArbeitsstelle.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtArbeitsstelle.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtArbeitsstelle.EvrovanOnFocusTextSelected = False
         Me.txtArbeitsstelle.EvrovanProzentAusgabeAktivieren = False
@@ -179,7 +179,7 @@ Partial Class KISDetailProjekte
         Me.txtAdrRechnung.EvrovanDataBoundProzentBox = False
         Me.txtAdrRechnung.EvrovanFormatEnabled = False
         Me.txtAdrRechnung.EvrovanFormatString = "#,##0.00"
-        Me.txtAdrRechnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NumericFormatValue
+        Me.txtAdrRechnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtAdrRechnung.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtAdrRechnung.EvrovanOnFocusTextSelected = False
         Me.txtAdrRechnung.EvrovanProzentAusgabeAktivieren = False
@@ -323,7 +323,7 @@ Partial Class KISDetailProjekte
         Me.grdProjekte.EvrovanDGVEditColumns = Nothing
         Me.grdProjekte.EvrovanDGVEnableFilter = True
         Me.grdProjekte.EvrovanDGVRegistryKey = "KISDetailProjekte_grdProjekte"
-        Me.grdProjekte.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.GridIdOnly
+        Me.grdProjekte.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdProjekte.EvrovanDGVStyle = True
         Me.grdProjekte.TabIndex = 2
         '
@@ -392,7 +392,7 @@ Partial Class KISDetailProjekte
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.KISVorgang
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.KIS
         Me.Text = "Vorgänge"
         Me.grpProjekt.ResumeLayout(False)
         Me.grpProjekt.PerformLayout()

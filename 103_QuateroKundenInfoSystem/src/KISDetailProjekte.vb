@@ -13,9 +13,9 @@ Public Class KISDetailProjekte
 
 #Region "Properties & Variables"
 
-    Public Property Adresse As Adressen.Allgemein.Adresse Implements IKISDetailForm.Adresse
-    Public Property MainForm As Allgemein.IBaumKISMainForm Implements IKISDetailForm.MainForm
-    Public Property KISBaum As KISBaumProvider Implements IKISDetailForm.KISBaum
+    Public Property Adresse As Adressen.Allgemein.Adresse
+    Public Property MainForm As Allgemein.IBaumKISMainForm
+    Public Property KISBaum As KISBaumProvider
 
 #End Region
 
@@ -37,7 +37,7 @@ Public Class KISDetailProjekte
         ' Add any initialization after the InitializeComponent() call.
         Me.MainForm = MainForm
         If Me.MainForm IsNot Nothing Then
-            Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.KISVorgang
+            Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.KIS
         End If
         Me.KISBaum = KISBaum
 
@@ -75,7 +75,7 @@ Public Class KISDetailProjekte
         ' BindingSource again would change nothing.
         grdProjekte.DataSource = Nothing
         grdProjekte.DataSource = bsProjekte
-        grdProjekte.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.DGVShortDate)
+        grdProjekte.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.Datum)
         bNavProjekte.BindingSource = bsProjekte
         If bsProjekte.DataSource IsNot Nothing Then
 

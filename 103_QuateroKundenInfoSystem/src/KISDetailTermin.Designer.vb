@@ -96,7 +96,7 @@ Partial Class KISDetailTermin
         Me.txtSachbearbeiter.EvrovanDataBoundProzentBox = False
         Me.txtSachbearbeiter.EvrovanFormatEnabled = False
         Me.txtSachbearbeiter.EvrovanFormatString = "#,##0.00"
-        Me.txtSachbearbeiter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Longdate
+        Me.txtSachbearbeiter.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DateValue
         Me.txtSachbearbeiter.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSachbearbeiter.EvrovanOnFocusTextSelected = False
         Me.txtSachbearbeiter.EvrovanProzentAusgabeAktivieren = False
@@ -133,7 +133,7 @@ Partial Class KISDetailTermin
         Me.txtProjekt.EvrovanDataBoundProzentBox = False
         Me.txtProjekt.EvrovanFormatEnabled = False
         Me.txtProjekt.EvrovanFormatString = "#,##0.00"
-        Me.txtProjekt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Longdate
+        Me.txtProjekt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DateValue
         Me.txtProjekt.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtProjekt.EvrovanOnFocusTextSelected = False
         Me.txtProjekt.EvrovanProzentAusgabeAktivieren = False
@@ -152,7 +152,7 @@ Partial Class KISDetailTermin
         Me.txtErinnerungFür.EvrovanDataBoundProzentBox = False
         Me.txtErinnerungFür.EvrovanFormatEnabled = False
         Me.txtErinnerungFür.EvrovanFormatString = "#,##0.00"
-        Me.txtErinnerungFür.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Longdate
+        Me.txtErinnerungFür.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DateValue
         Me.txtErinnerungFür.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtErinnerungFür.EvrovanOnFocusTextSelected = False
         Me.txtErinnerungFür.EvrovanProzentAusgabeAktivieren = False
@@ -180,7 +180,7 @@ Partial Class KISDetailTermin
         Me.txtErinnerung.EvrovanDataBoundProzentBox = False
         Me.txtErinnerung.EvrovanFormatEnabled = False
         Me.txtErinnerung.EvrovanFormatString = "#,##0.00"
-        Me.txtErinnerung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Longdate
+        Me.txtErinnerung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DateValue
         Me.txtErinnerung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtErinnerung.EvrovanOnFocusTextSelected = False
         Me.txtErinnerung.EvrovanProzentAusgabeAktivieren = False
@@ -208,7 +208,7 @@ Partial Class KISDetailTermin
         Me.txtVorgang.EvrovanDataBoundProzentBox = False
         Me.txtVorgang.EvrovanFormatEnabled = False
         Me.txtVorgang.EvrovanFormatString = "#,##0.00"
-        Me.txtVorgang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Longdate
+        Me.txtVorgang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DateValue
         Me.txtVorgang.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVorgang.EvrovanOnFocusTextSelected = False
         Me.txtVorgang.EvrovanProzentAusgabeAktivieren = False
@@ -245,7 +245,7 @@ Partial Class KISDetailTermin
         Me.txtTerminart.EvrovanDataBoundProzentBox = False
         Me.txtTerminart.EvrovanFormatEnabled = False
         Me.txtTerminart.EvrovanFormatString = "#,##0.00"
-        Me.txtTerminart.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Longdate
+        Me.txtTerminart.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DateValue
         Me.txtTerminart.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtTerminart.EvrovanOnFocusTextSelected = False
         Me.txtTerminart.EvrovanProzentAusgabeAktivieren = False
@@ -283,7 +283,7 @@ Partial Class KISDetailTermin
         Me.txtBeschreibung.EvrovanDataBoundProzentBox = False
         Me.txtBeschreibung.EvrovanFormatEnabled = False
         Me.txtBeschreibung.EvrovanFormatString = "#,##0.00"
-        Me.txtBeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Longdate
+        Me.txtBeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DateValue
         Me.txtBeschreibung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBeschreibung.EvrovanOnFocusTextSelected = False
         Me.txtBeschreibung.EvrovanProzentAusgabeAktivieren = False
@@ -300,7 +300,7 @@ Partial Class KISDetailTermin
         Me.btnTerminAnzeigen.Location = New System.Drawing.Point(9, 524)
         Me.btnTerminAnzeigen.Name = "btnTerminAnzeigen"
         Me.btnTerminAnzeigen.Size = New System.Drawing.Size(127, 32)
-        Me.btnTerminAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnTerminAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnTerminAnzeigen.EvrovanClickOnEnter = False
         Me.btnTerminAnzeigen.EvrovanImageKey = "Terminplaner"
         Me.btnTerminAnzeigen.TabIndex = 40
@@ -354,7 +354,7 @@ Partial Class KISDetailTermin
         Me.grdArbeitsmittel.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn3)
         Me.grdArbeitsmittel.EvrovanDGVEditColumns = Nothing
         Me.grdArbeitsmittel.EvrovanDGVRegistryKey = "KISDetailTermin_grdArbeitsmittel"
-        Me.grdArbeitsmittel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Save_Order
+        Me.grdArbeitsmittel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.grdArbeitsmittel.EvrovanDGVStyle = True
         Me.grdArbeitsmittel.TabIndex = 4
         '
@@ -441,7 +441,7 @@ Partial Class KISDetailTermin
         Me.txtDauer.EvrovanDataBoundProzentBox = False
         Me.txtDauer.EvrovanFormatEnabled = False
         Me.txtDauer.EvrovanFormatString = "#,##0.00"
-        Me.txtDauer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Longdate
+        Me.txtDauer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DateValue
         Me.txtDauer.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtDauer.EvrovanOnFocusTextSelected = False
         Me.txtDauer.EvrovanProzentAusgabeAktivieren = False
@@ -472,7 +472,7 @@ Partial Class KISDetailTermin
         Me.txtEnde.EvrovanDataBoundProzentBox = False
         Me.txtEnde.EvrovanFormatEnabled = False
         Me.txtEnde.EvrovanFormatString = "#,##0.00"
-        Me.txtEnde.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Longdate
+        Me.txtEnde.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DateValue
         Me.txtEnde.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtEnde.EvrovanOnFocusTextSelected = False
         Me.txtEnde.EvrovanProzentAusgabeAktivieren = False
@@ -502,7 +502,7 @@ Partial Class KISDetailTermin
         Me.txtBeginn.EvrovanDataBoundProzentBox = False
         Me.txtBeginn.EvrovanFormatEnabled = False
         Me.txtBeginn.EvrovanFormatString = "#,##0.00"
-        Me.txtBeginn.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Longdate
+        Me.txtBeginn.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DateValue
         Me.txtBeginn.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBeginn.EvrovanOnFocusTextSelected = False
         Me.txtBeginn.EvrovanProzentAusgabeAktivieren = False

@@ -10,9 +10,9 @@ Public Class KISDetailTermin
     Inherits Quatero.Basis.Forms.EvrovanForm
     Implements IKISDetailForm
 
-    Public Property Termin As KISTermin Implements IKISDetailForm.Objekt
+    Public Property Termin As KISTermin
 
-    Public Property MainForm As IBaumKISMainForm Implements IKISDetailForm.MainForm
+    Public Property MainForm As IBaumKISMainForm
 
 
 
@@ -38,7 +38,7 @@ Public Class KISDetailTermin
         Me.MainForm = MainForm
         ' This changes the main form's help context. This window's own context is set in the
         ' designer.
-        If Me.MainForm IsNot Nothing Then Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.Kundenservice_Termin
+        If Me.MainForm IsNot Nothing Then Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.KIS
 
         Me.KISBaum = KISBaum
         Me.EvrovanFormMouseDownEnabled = True
@@ -50,7 +50,7 @@ Public Class KISDetailTermin
     ''' <summary>
     ''' Zeigt den Termin an
     ''' </summary>
-    Public Sub ShowTermin(ByVal Termin As KISTermin) Implements IKISDetailForm.ShowObject
+    Public Sub ShowTermin(ByVal Termin As KISTermin)
 
         ' An empty appointment or one with LfdNr zero or below is ignored, so the window keeps
         ' whatever it showed before.

@@ -156,7 +156,7 @@ Partial Class KISDetailTermine
         Me.grdArbeitsmittel.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumnStyle14)
         Me.grdArbeitsmittel.EvrovanDGVEditColumns = Nothing
         Me.grdArbeitsmittel.EvrovanDGVRegistryKey = "KISDetailTermine_grdArbeitsmittel"
-        Me.grdArbeitsmittel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.UserDefined
+        Me.grdArbeitsmittel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdArbeitsmittel.EvrovanDGVStyle = True
         Me.grdArbeitsmittel.TabIndex = 81
         '
@@ -188,7 +188,7 @@ Partial Class KISDetailTermine
         Me.txtBeschreibung.EvrovanDataBoundProzentBox = False
         Me.txtBeschreibung.EvrovanFormatEnabled = False
         Me.txtBeschreibung.EvrovanFormatString = "#,##0.00"
-        Me.txtBeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.IstStringTyp
+        Me.txtBeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBeschreibung.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtBeschreibung.EvrovanOnFocusTextSelected = False
         Me.txtBeschreibung.EvrovanProzentAusgabeAktivieren = False
@@ -209,7 +209,7 @@ Partial Class KISDetailTermine
         Me.txtArbeitsstelle.EvrovanDataBoundProzentBox = False
         Me.txtArbeitsstelle.EvrovanFormatEnabled = False
         Me.txtArbeitsstelle.EvrovanFormatString = "#,##0.00"
-        Me.txtArbeitsstelle.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.IstStringTyp
+        Me.txtArbeitsstelle.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtArbeitsstelle.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtArbeitsstelle.EvrovanOnFocusTextSelected = False
         Me.txtArbeitsstelle.EvrovanProzentAusgabeAktivieren = False
@@ -230,7 +230,7 @@ Partial Class KISDetailTermine
         Me.txtAdrRechnung.EvrovanDataBoundProzentBox = False
         Me.txtAdrRechnung.EvrovanFormatEnabled = False
         Me.txtAdrRechnung.EvrovanFormatString = "#,##0.00"
-        Me.txtAdrRechnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.IstStringTyp
+        Me.txtAdrRechnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtAdrRechnung.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtAdrRechnung.EvrovanOnFocusTextSelected = False
         Me.txtAdrRechnung.EvrovanProzentAusgabeAktivieren = False
@@ -428,7 +428,7 @@ Partial Class KISDetailTermine
         Me.grdTermine.EvrovanDGVEditColumns = Nothing
         Me.grdTermine.EvrovanDGVEnableFilter = True
         Me.grdTermine.EvrovanDGVRegistryKey = "KISDetailTermine_grdTermine"
-        Me.grdTermine.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.UserDefined
+        Me.grdTermine.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdTermine.EvrovanDGVStyle = True
         Me.grdTermine.TabIndex = 2
         '

@@ -29,7 +29,7 @@ Public Class KISDetailTermine
         InitializeComponent()
 
         Me.MainForm = MainForm
-        Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.CommonTasksKisTermine
+        Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.KIS
         Me.KISBaum = KISBaum
 
         ' MouseDownEvent
@@ -60,7 +60,7 @@ Public Class KISDetailTermine
         grdTermine.DataSource = Nothing
         grdTermine.DataSource = bsTermine
 
-        grdTermine.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.Date_Short)
+        grdTermine.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.Datum)
         bNavTermine.BindingSource = bsTermine
 
         If Not bsTermine.DataSource Is Nothing Then

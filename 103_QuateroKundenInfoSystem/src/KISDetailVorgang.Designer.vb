@@ -127,7 +127,7 @@ Partial Class KISDetailVorgang
         Me.txtInfo.EvrovanDataBoundProzentBox = False
         Me.txtInfo.EvrovanFormatEnabled = False
         Me.txtInfo.EvrovanFormatString = "#,##0.00"
-        Me.txtInfo.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtInfo.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtInfo.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtInfo.EvrovanOnFocusTextSelected = False
         Me.txtInfo.EvrovanProzentAusgabeAktivieren = False
@@ -155,7 +155,7 @@ Partial Class KISDetailVorgang
         Me.txtStatus.EvrovanDataBoundProzentBox = False
         Me.txtStatus.EvrovanFormatEnabled = False
         Me.txtStatus.EvrovanFormatString = "#,##0.00"
-        Me.txtStatus.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtStatus.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtStatus.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtStatus.EvrovanOnFocusTextSelected = False
         Me.txtStatus.EvrovanProzentAusgabeAktivieren = False
@@ -183,7 +183,7 @@ Partial Class KISDetailVorgang
         Me.txtDatum.EvrovanDataBoundProzentBox = False
         Me.txtDatum.EvrovanFormatEnabled = False
         Me.txtDatum.EvrovanFormatString = "#,##0.00"
-        Me.txtDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtDatum.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtDatum.EvrovanOnFocusTextSelected = False
         Me.txtDatum.EvrovanProzentAusgabeAktivieren = False
@@ -200,7 +200,7 @@ Partial Class KISDetailVorgang
         Me.btnDatenBilder.Location = New System.Drawing.Point(160, 556)
         Me.btnDatenBilder.Name = "btnDatenBilder"
         Me.btnDatenBilder.Size = New System.Drawing.Size(123, 32)
-        Me.btnDatenBilder.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnDatenBilder.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnDatenBilder.EvrovanClickOnEnter = False
         Me.btnDatenBilder.EvrovanImageKey = "Dokumente"
         Me.btnDatenBilder.TabIndex = 46
@@ -391,7 +391,7 @@ Partial Class KISDetailVorgang
         Me.grdPositionen.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn14)
         Me.grdPositionen.EvrovanDGVEditColumns = Nothing
         Me.grdPositionen.EvrovanDGVRegistryKey = "KISDetailVorgang_grdPositionen"
-        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NurSichereDaten
+        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdPositionen.EvrovanDGVStyle = True
         Me.grdPositionen.TabIndex = 3
         '
@@ -403,7 +403,7 @@ Partial Class KISDetailVorgang
         Me.btnVorgangAnzeigen.Location = New System.Drawing.Point(9, 556)
         Me.btnVorgangAnzeigen.Name = "btnVorgangAnzeigen"
         Me.btnVorgangAnzeigen.Size = New System.Drawing.Size(145, 32)
-        Me.btnVorgangAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnVorgangAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnVorgangAnzeigen.EvrovanClickOnEnter = False
         Me.btnVorgangAnzeigen.EvrovanImageKey = "Regie"
         Me.btnVorgangAnzeigen.TabIndex = 40
@@ -463,7 +463,7 @@ Partial Class KISDetailVorgang
         Me.txtStatistikRohertragProStunde.EvrovanDataBoundProzentBox = False
         Me.txtStatistikRohertragProStunde.EvrovanFormatEnabled = True
         Me.txtStatistikRohertragProStunde.EvrovanFormatString = "#,##0.00"
-        Me.txtStatistikRohertragProStunde.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtStatistikRohertragProStunde.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtStatistikRohertragProStunde.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtStatistikRohertragProStunde.EvrovanOnFocusTextSelected = False
         Me.txtStatistikRohertragProStunde.EvrovanProzentAusgabeAktivieren = False
@@ -494,7 +494,7 @@ Partial Class KISDetailVorgang
         Me.txtStatistikRohertrag.EvrovanDataBoundProzentBox = False
         Me.txtStatistikRohertrag.EvrovanFormatEnabled = True
         Me.txtStatistikRohertrag.EvrovanFormatString = "#,##0.00"
-        Me.txtStatistikRohertrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtStatistikRohertrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtStatistikRohertrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtStatistikRohertrag.EvrovanOnFocusTextSelected = False
         Me.txtStatistikRohertrag.EvrovanProzentAusgabeAktivieren = False
@@ -525,7 +525,7 @@ Partial Class KISDetailVorgang
         Me.txtStatistikMaterialzuschlag.EvrovanDataBoundProzentBox = False
         Me.txtStatistikMaterialzuschlag.EvrovanFormatEnabled = True
         Me.txtStatistikMaterialzuschlag.EvrovanFormatString = "#,##0.00"
-        Me.txtStatistikMaterialzuschlag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtStatistikMaterialzuschlag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtStatistikMaterialzuschlag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtStatistikMaterialzuschlag.EvrovanOnFocusTextSelected = False
         Me.txtStatistikMaterialzuschlag.EvrovanProzentAusgabeAktivieren = False
@@ -565,7 +565,7 @@ Partial Class KISDetailVorgang
         Me.txtStatistikLohnzuschlag.EvrovanDataBoundProzentBox = False
         Me.txtStatistikLohnzuschlag.EvrovanFormatEnabled = True
         Me.txtStatistikLohnzuschlag.EvrovanFormatString = "#,##0.00"
-        Me.txtStatistikLohnzuschlag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtStatistikLohnzuschlag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtStatistikLohnzuschlag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtStatistikLohnzuschlag.EvrovanOnFocusTextSelected = False
         Me.txtStatistikLohnzuschlag.EvrovanProzentAusgabeAktivieren = False
@@ -596,7 +596,7 @@ Partial Class KISDetailVorgang
         Me.txtVerkaufZuAbschlag.EvrovanDataBoundProzentBox = False
         Me.txtVerkaufZuAbschlag.EvrovanFormatEnabled = True
         Me.txtVerkaufZuAbschlag.EvrovanFormatString = "#,##0.00"
-        Me.txtVerkaufZuAbschlag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtVerkaufZuAbschlag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVerkaufZuAbschlag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVerkaufZuAbschlag.EvrovanOnFocusTextSelected = False
         Me.txtVerkaufZuAbschlag.EvrovanProzentAusgabeAktivieren = False
@@ -627,7 +627,7 @@ Partial Class KISDetailVorgang
         Me.txtVerkaufMaterial.EvrovanDataBoundProzentBox = False
         Me.txtVerkaufMaterial.EvrovanFormatEnabled = True
         Me.txtVerkaufMaterial.EvrovanFormatString = "#,##0.00"
-        Me.txtVerkaufMaterial.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtVerkaufMaterial.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVerkaufMaterial.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVerkaufMaterial.EvrovanOnFocusTextSelected = False
         Me.txtVerkaufMaterial.EvrovanProzentAusgabeAktivieren = False
@@ -667,7 +667,7 @@ Partial Class KISDetailVorgang
         Me.txtVerkaufLohn.EvrovanDataBoundProzentBox = False
         Me.txtVerkaufLohn.EvrovanFormatEnabled = True
         Me.txtVerkaufLohn.EvrovanFormatString = "#,##0.00"
-        Me.txtVerkaufLohn.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtVerkaufLohn.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVerkaufLohn.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVerkaufLohn.EvrovanOnFocusTextSelected = False
         Me.txtVerkaufLohn.EvrovanProzentAusgabeAktivieren = False
@@ -698,7 +698,7 @@ Partial Class KISDetailVorgang
         Me.txtEinkaufMaterial.EvrovanDataBoundProzentBox = False
         Me.txtEinkaufMaterial.EvrovanFormatEnabled = True
         Me.txtEinkaufMaterial.EvrovanFormatString = "#,##0.00"
-        Me.txtEinkaufMaterial.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtEinkaufMaterial.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtEinkaufMaterial.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtEinkaufMaterial.EvrovanOnFocusTextSelected = False
         Me.txtEinkaufMaterial.EvrovanProzentAusgabeAktivieren = False
@@ -738,7 +738,7 @@ Partial Class KISDetailVorgang
         Me.txtEinkaufLohn.EvrovanDataBoundProzentBox = False
         Me.txtEinkaufLohn.EvrovanFormatEnabled = True
         Me.txtEinkaufLohn.EvrovanFormatString = "#,##0.00"
-        Me.txtEinkaufLohn.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtEinkaufLohn.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtEinkaufLohn.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtEinkaufLohn.EvrovanOnFocusTextSelected = False
         Me.txtEinkaufLohn.EvrovanProzentAusgabeAktivieren = False
@@ -780,7 +780,7 @@ Partial Class KISDetailVorgang
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.KundeninfoSystemDetailSeite
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.KIS
         Me.Text = "Vorgang"
         CType(Me.bsPositionen, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox1.ResumeLayout(False)

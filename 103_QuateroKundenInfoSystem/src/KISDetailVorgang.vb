@@ -27,7 +27,7 @@ Public Class KISDetailVorgang
         InitializeComponent()
 
         Me.MainForm = MainForm
-        Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.KundeninfoSystemDetailSeite
+        Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.KIS
         Me.KISBaum = KISBaum
 
         Me.EvrovanFormMouseDownEnabled = True
@@ -50,12 +50,12 @@ Public Class KISDetailVorgang
 
     Public Property Vorgang() As KISRegieauftrag
 
-    Public Property MainForm() As IBaumKISMainForm Implements IKISDetailForm.MainForm
+    Public Property MainForm() As IBaumKISMainForm
 
 
-    Public Property KISBaum() As KISBaumProvider Implements IKISDetailForm.KISBaum
+    Public Property KISBaum() As KISBaumProvider
 
-    Public Sub ShowVorgang(ByVal Vorgang As KISRegieauftrag) Implements IKISDetailForm.ShowVorgangWiedervorlage, IKISDetailForm.ShowVorgang
+    Public Sub ShowVorgang(ByVal Vorgang As KISRegieauftrag)
         ' An empty order number changes nothing, and the previously shown order stays on screen.
         If Vorgang Is Nothing OrElse IsStringLeer(Vorgang.Nummer) Then Exit Sub
 
@@ -81,8 +81,8 @@ Public Class KISDetailVorgang
         grdPositionen.DataSource = bsPositionen
         ' The position table must contain EK, VK, Rabatt and Menge, because Columns("Menge") is
         ' used without a check.
-        grdPositionen.SetColumnFormat("EK", EvrovanDataGridViewColumnFormat.Währung)
-        grdPositionen.SetColumnFormat("VK", EvrovanDataGridViewColumnFormat.Währung)
+        grdPositionen.SetColumnFormat("EK", EvrovanDataGridViewColumnFormat.Betrag)
+        grdPositionen.SetColumnFormat("VK", EvrovanDataGridViewColumnFormat.Betrag)
         grdPositionen.SetColumnFormat("Rabatt", EvrovanDataGridViewColumnFormat.Prozent)
         grdPositionen.Columns("Menge").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
         grdPositionen.Columns("Menge").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter

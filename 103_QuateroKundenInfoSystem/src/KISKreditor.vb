@@ -102,8 +102,8 @@ Public Class KISKreditor
 
             ' The licence is checked before the access right, and either failure ends the call
             ' without opening the screen.
-            If Not Basis.Registrierung.ModulFreigeschalten(Basis.Registrierung.Modul.KreditorenFibu, True) Then Exit Sub
-            If Not Basis.ZugriffRecht.Berechtigt(Basis.ZugriffRecht.ZurgriffsRechtTyp.KreditorenVerwaltung, True) Then Exit Sub
+            If Not Basis.Registrierung.ModulFreigeschalten(Basis.Registrierung.Modul.Kreditoren, True) Then Exit Sub
+            If Not Basis.ZugriffRecht.Berechtigt(Basis.ZugriffRecht.ZurgriffsRechtTyp.Kreditoren, True) Then Exit Sub
             Dim ha As New FiBu.Access.InteropStart
             ha.ShowKreditor(Me.RechNr, CStr(Me.LiefNr))
         End If

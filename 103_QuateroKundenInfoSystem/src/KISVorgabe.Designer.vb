@@ -85,7 +85,7 @@ Partial Class KISVorgabe
         Me.grpGlobal.VorgabeKey = ""
         Me.grpGlobal.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Login
         Me.grpGlobal.VorgabeSelectedValue = -1
-        Me.grpGlobal.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Alles
+        Me.grpGlobal.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'grpLokal
         '
@@ -110,7 +110,7 @@ Partial Class KISVorgabe
         Me.grpLokal.VorgabeKey = Nothing
         Me.grpLokal.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Login
         Me.grpLokal.VorgabeSelectedValue = -1
-        Me.grpLokal.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Alles
+        Me.grpLokal.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'GroupBox1
         '
@@ -240,8 +240,8 @@ Partial Class KISVorgabe
         Me.VorgabeCheckBox5.VorgabeDefaultValue = "1"
         Me.VorgabeCheckBox5.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox5.VorgabeKey = "KISUnterelementeLaden_Briefe"
-        Me.VorgabeCheckBox5.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.UserInformation
-        Me.VorgabeCheckBox5.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Benutzer
+        Me.VorgabeCheckBox5.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.KundenInfoSystem
+        Me.VorgabeCheckBox5.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'PictureBox1
         '
@@ -272,8 +272,8 @@ Partial Class KISVorgabe
         Me.chkAdrAnlegenKalkulation.VorgabeDefaultValue = "1"
         Me.chkAdrAnlegenKalkulation.VorgabeInfoText = Nothing
         Me.chkAdrAnlegenKalkulation.VorgabeKey = "KISUnterelementeLaden_Termine"
-        Me.chkAdrAnlegenKalkulation.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.UserInformation
-        Me.chkAdrAnlegenKalkulation.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Benutzer
+        Me.chkAdrAnlegenKalkulation.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.KundenInfoSystem
+        Me.chkAdrAnlegenKalkulation.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label5
         '
@@ -295,8 +295,8 @@ Partial Class KISVorgabe
         Me.VorgabeCheckBox4.VorgabeDefaultValue = "1"
         Me.VorgabeCheckBox4.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox4.VorgabeKey = "KISUnterelementeLaden_Bestellungen"
-        Me.VorgabeCheckBox4.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.UserInformation
-        Me.VorgabeCheckBox4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Benutzer
+        Me.VorgabeCheckBox4.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.KundenInfoSystem
+        Me.VorgabeCheckBox4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label1
         '
@@ -327,8 +327,8 @@ Partial Class KISVorgabe
         Me.VorgabeCheckBox1.VorgabeDefaultValue = "1"
         Me.VorgabeCheckBox1.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox1.VorgabeKey = "KISUnterelementeLaden_Kreditoren"
-        Me.VorgabeCheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.UserInformation
-        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Benutzer
+        Me.VorgabeCheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.KundenInfoSystem
+        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'VorgabeCheckBox2
         '
@@ -341,8 +341,8 @@ Partial Class KISVorgabe
         Me.VorgabeCheckBox2.VorgabeDefaultValue = "1"
         Me.VorgabeCheckBox2.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox2.VorgabeKey = "KISUnterelementeLaden_Debitoren"
-        Me.VorgabeCheckBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.UserInformation
-        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Benutzer
+        Me.VorgabeCheckBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.KundenInfoSystem
+        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label3
         '
@@ -364,8 +364,8 @@ Partial Class KISVorgabe
         Me.VorgabeCheckBox3.VorgabeDefaultValue = "1"
         Me.VorgabeCheckBox3.VorgabeInfoText = ""
         Me.VorgabeCheckBox3.VorgabeKey = "KISUnterelementeLaden_Preisspiegel"
-        Me.VorgabeCheckBox3.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.UserInformation
-        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Benutzer
+        Me.VorgabeCheckBox3.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.KundenInfoSystem
+        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label9
         '
@@ -396,8 +396,8 @@ Partial Class KISVorgabe
         Me.CheckBox2.VorgabeDefaultValue = "1"
         Me.CheckBox2.VorgabeInfoText = Nothing
         Me.CheckBox2.VorgabeKey = "KISUnterelementeLaden_Kassenbelege"
-        Me.CheckBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.UserInformation
-        Me.CheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Benutzer
+        Me.CheckBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.KundenInfoSystem
+        Me.CheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'CheckBox1
         '
@@ -410,8 +410,8 @@ Partial Class KISVorgabe
         Me.CheckBox1.VorgabeDefaultValue = "1"
         Me.CheckBox1.VorgabeInfoText = Nothing
         Me.CheckBox1.VorgabeKey = "KISUnterelementeLaden_Regievorgänge"
-        Me.CheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.UserInformation
-        Me.CheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Benutzer
+        Me.CheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.KundenInfoSystem
+        Me.CheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label6
         '
@@ -433,8 +433,8 @@ Partial Class KISVorgabe
         Me.chkProjektaufträge.VorgabeDefaultValue = "1"
         Me.chkProjektaufträge.VorgabeInfoText = ""
         Me.chkProjektaufträge.VorgabeKey = "KISUnterelementeLaden_Projektaufträge"
-        Me.chkProjektaufträge.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.UserInformation
-        Me.chkProjektaufträge.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Benutzer
+        Me.chkProjektaufträge.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.KundenInfoSystem
+        Me.chkProjektaufträge.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label7
         '
@@ -456,8 +456,8 @@ Partial Class KISVorgabe
         Me.chkProjektAlleStatus.VorgabeDefaultValue = "0"
         Me.chkProjektAlleStatus.VorgabeInfoText = "Soll im KIS Baum bei den Projektaufträgen alle Status geladen werden."
         Me.chkProjektAlleStatus.VorgabeKey = "KIS_AlleStatus"
-        Me.chkProjektAlleStatus.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Login
-        Me.chkProjektAlleStatus.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Benutzer
+        Me.chkProjektAlleStatus.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein_Infos
+        Me.chkProjektAlleStatus.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'btnStandardFarbe
         '
@@ -482,7 +482,7 @@ Partial Class KISVorgabe
         Me.txtHintergrundFarbe.VorgabeInfoText = Nothing
         Me.txtHintergrundFarbe.VorgabeKey = "KISHintergrundFarbe"
         Me.txtHintergrundFarbe.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.UserInformation
-        Me.txtHintergrundFarbe.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Benutzer
+        Me.txtHintergrundFarbe.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label4
         '
@@ -514,7 +514,7 @@ Partial Class KISVorgabe
         Me.txtHintergrundFarbeAuswahl.VorgabeInfoText = ""
         Me.txtHintergrundFarbeAuswahl.VorgabeKey = Nothing
         Me.txtHintergrundFarbeAuswahl.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Login
-        Me.txtHintergrundFarbeAuswahl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Alles
+        Me.txtHintergrundFarbeAuswahl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'KISVorgabe
         '

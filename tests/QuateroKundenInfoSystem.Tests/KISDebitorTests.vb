@@ -1,0 +1,77 @@
+Imports Quatero.Adressen.Allgemein
+Imports Quatero.Debitoren.Allgemein
+Imports Quatero.KundenInfoSystem
+Imports Xunit
+
+''' <summary>The customer information's debtors (KISConnect, KISDebitor) on the SQL Server stand-in.</summary>
+Public Class KISDebitorTests
+    Implements IClassFixture(Of ServerFixture)
+
+    Public Sub New(server As ServerFixture)
+        Quatero.Basis.App.IsTest = True
+    End Sub
+
+    Private Shared Sub Rechnung(rechNr As String, kdNr As Integer)
+        Dim cmd = KISConnect.SqlConnector.CreateSqlCommand()
+        cmd.CommandText = "INSERT INTO DebiVerw_Rechnungen (RechNr, KdNr, VorgNr, RechDatum, UST) VALUES (@RechNr, @KdNr, 'R-1', @Datum, 19)"
+        cmd.Parameters.AddWithValue("@RechNr", rechNr)
+        cmd.Parameters.AddWithValue("@KdNr", kdNr)
+        cmd.Parameters.AddWithValue("@Datum", #3/1/2025#)
+        cmd.ExecuteNonQuery()
+    End Sub
+
+    Private Shared Sub Buchen(rechNr As String, kdNr As Integer, konto As DebitorEvrovanKonto, betrag As Double)
+        Dim b As New DebitorBuchungBase With {.RechNr = rechNr, .KdNr = kdNr, .VorgNr = "R-1", .Datum = #3/2/2025#, .Betrag = betrag,
+                                              .KontoFiBu = "", .KontoEvrovan = konto, .Bemerkung = "", .OPBerechnung = True}
+        b.Speichern()
+    End Sub
+
+    <Fact>
+    Public Sub AKISDebtorsOpenAmount()
+        Rechnung("K-1", 501) : Buchen("K-1", 501, DebitorEvrovanKonto.Schlussrechnung, 1190) : Buchen("K-1", 501, DebitorEvrovanKonto.Zahlungseingang, 1000)
+        Rechnung("K-2", 501) : Buchen("K-2", 501, DebitorEvrovanKonto.Abschlagrechnung, 595)
+        Rechnung("K-3", 502) : Buchen("K-3", 502, DebitorEvrovanKonto.Schlussrechnung, 100)
+        Dim kunde As New Adresse(501, AdrGruppe.Kunde)
+
+        ' The tree's "Debitoren (2), Offen: ..." node: what the customer still owes on all invoices.
+        Assert.Equal(2, KISConnect.GetAnzahlDebitoren(kunde))
+        Assert.Equal(785.0, KISConnect.GetDebitorenOffenKunde(kunde))
+
+        Dim debitoren = KISConnect.GetDebitoren(kunde).OrderBy(Function(d) d.RechNr).ToList()
+        Assert.Equal({"K-1", "K-2"}, debitoren.Select(Function(d) d.RechNr))
+        Assert.Equal({1190.0, 595.0}, debitoren.Select(Function(d) d.BetragBrutto))
+        Assert.Equal(1000.0, debitoren(0).BetragNetto, 6)
+        Assert.Equal({190.0, 595.0}, debitoren.Select(Function(d) d.GetOPBetrag()))
+        Assert.Equal("Rechnung", debitoren(0).GetArtBezeichnung())
+    End Sub
+
+    <Fact>
+    Public Sub ACreditNoteIsListedAsSuchAndLowersTheOpenAmount()
+        Rechnung("K-10", 503) : Buchen("K-10", 503, DebitorEvrovanKonto.Schlussrechnung, 300)
+        Rechnung("G-10", 503) : Buchen("G-10", 503, DebitorEvrovanKonto.Gutschrift, 119)
+        Dim kunde As New Adresse(503, AdrGruppe.Kunde)
+
+        Assert.Equal(181.0, KISConnect.GetDebitorenOffenKunde(kunde))
+        Dim gutschrift = KISConnect.GetDebitoren(kunde).Single(Function(d) d.RechNr = "G-10")
+        Assert.True(gutschrift.IsGutschrift)
+        Assert.Equal("Gutschrift", gutschrift.GetArtBezeichnung())
+        Assert.Equal(-119.0, gutschrift.BetragBrutto)
+    End Sub
+
+    <Fact>
+    Public Sub AKISCreditorsOpenAmount()
+        Dim cmd = KISConnect.SqlConnector.CreateSqlCommand()
+        cmd.CommandText = "INSERT INTO KrediVerw_Rechnungen (RechNr, LiefNr, RechDatum, ValutaDatum, Bankeinzug, SkontoZiel, ZahlZiel, Hauswährung, Druckwährung, FiBuGebucht, UST) " &
+                          "VALUES ('E-1', 504, @Datum, @Datum, 0, 0, 14, 'EUR', 'EUR', 0, 19); " &
+                          "INSERT INTO KrediVerw_Buchungen (RechNr, LiefNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, OPBerechnung, FiBuGebucht) VALUES " &
+                          "('E-1', 504, 'NO_Vorg', @Datum, -238, '', 'Eingangsrechnung', 1, 0), ('E-1', 504, 'NO_Vorg', @Datum, 200, '', 'Zahlungsausgang', 1, 0)"
+        cmd.Parameters.AddWithValue("@Datum", #3/1/2025#)
+        cmd.ExecuteNonQuery()
+        Dim lieferant As New Adresse(504, AdrGruppe.Kunde)
+
+        Assert.Equal(1, KISConnect.GetAnzahlKreditoren(lieferant))
+        Assert.Equal(38.0, KISConnect.GetKreditorenOffenLieferant(lieferant))
+        Dim kreditor = KISConnect.GetKreditoren(lieferant).Single()
+        Assert.Equal({238.0, 38.0}, {kreditor.BetragBrutto, kreditor.GetOPBetrag()})
+    End Sub
+End Class
