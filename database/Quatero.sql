@@ -5676,31 +5676,21 @@ CREATE TABLE BestellElementeAuswahl (
     [LagerMenge] float NULL, [ProjektEKVerwenden] bit NOT NULL DEFAULT 0, [UPosLfdZaehler] int NULL,
     PRIMARY KEY ([ProgID], [Sort]))
 GO
--- 097 online orders: the status names of the order form, and the order list of one program
--- instance (KT_ABA_Kopf_TEMP), which KT_ABA_TempKopfDaten_Erzeugen fills anew from the work
--- orders (Art 5) of the last @In_AnzTage days, with the site address as Arbeit_*.
+-- 097 online orders: the status names of the order form, and the procedure that fills the order
+-- list of one program instance (KT_ABA_Kopf_Temp, above) anew from the work orders (Art 5) of the
+-- last @In_AnzTage days, with the site address as Arbeit_*.
 IF OBJECT_ID(N'dbo.KT_ABA_Status') IS NULL
 CREATE TABLE KT_ABA_Status ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] nvarchar(255) NULL)
-GO
-IF OBJECT_ID(N'dbo.KT_ABA_Kopf_TEMP') IS NULL
-CREATE TABLE KT_ABA_Kopf_TEMP (
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProgID] nvarchar(255) NULL, [Vorgang] nvarchar(10) NULL,
-    [Bezeichnung] nvarchar(max) NULL, [Termin] nvarchar(255) NULL, [Zeit] nvarchar(255) NULL, [LfdNr_Termin] nvarchar(255) NULL,
-    [Monteur] nvarchar(255) NULL, [AngestelltenNr] int NULL, [GeräteNummer] int NULL, [ABA_Status] nvarchar(255) NULL,
-    [Suchname] nvarchar(255) NULL, [Arbeit_Name] nvarchar(255) NULL, [Arbeit_Straße] nvarchar(255) NULL,
-    [Arbeit_Ort] nvarchar(255) NULL, [Arbeit_Telefon] nvarchar(255) NULL, [Arbeit_Handy] nvarchar(255) NULL,
-    [Kostenstelle] nvarchar(255) NULL, [ZurVerrechnungFreigegeben] bit NOT NULL DEFAULT 0,
-    [VomMonteurFreigegeben] bit NOT NULL DEFAULT 0, [Markiert] bit NOT NULL DEFAULT 0)
 GO
 CREATE PROCEDURE [dbo].[KT_ABA_TempKopfDaten_Erzeugen] @IN_ProgID nvarchar(255), @IN_AllesMarkieren bit, @In_AnzTage int, @IN_EvrovanCloud bit = 0
 AS
 BEGIN
     SET NOCOUNT ON
-    DELETE FROM KT_ABA_Kopf_TEMP WHERE ProgID = @IN_ProgID
-    INSERT INTO KT_ABA_Kopf_TEMP (ProgID, Vorgang, Bezeichnung, Termin, Zeit, LfdNr_Termin, Monteur, ABA_Status, Suchname, Arbeit_Name,
-        Arbeit_Straße, Arbeit_Ort, Arbeit_Telefon, Arbeit_Handy, Kostenstelle, ZurVerrechnungFreigegeben, VomMonteurFreigegeben, Markiert)
-    SELECT @IN_ProgID, Nummer, Bezeichnung, Termin, Zeit, LfdNr_Termin, Monteur, ABA_Status, Suchname, B_Name1,
-        B_Strasse, B_Ort, B_Telefon, B_Handy, Kostenstelle_1, ISNULL(ZurVerrechnungFreigegeben, 0), ISNULL(VomMonteurFreigegeben, 0), @IN_AllesMarkieren
+    DELETE FROM KT_ABA_Kopf_Temp WHERE ProgID = @IN_ProgID
+    INSERT INTO KT_ABA_Kopf_Temp (ProgID, Vorgang, GeräteNummer, Bezeichnung, Termin, Zeit, Monteur, ABA_Status, Suchname, Arbeit_Name,
+        Arbeit_Straße, Arbeit_Ort, Arbeit_Telefon, Arbeit_Handy, ArbeitsauftragBemerkung, AusstattungsNummer, ZurVerrechnungFreigegeben, Abgleichen)
+    SELECT @IN_ProgID, Nummer, 0, Bezeichnung, Termin, Zeit, Monteur, ABA_Status, Suchname, B_Name1,
+        B_Strasse, B_Ort, B_Telefon, B_Handy, ArbeitsauftragBemerkung, AusstattungsNummer, ISNULL(ZurVerrechnungFreigegeben, 0), @IN_AllesMarkieren
     FROM KleinteilKopf WHERE Art = 5 AND ErfassungsDatum >= DATEADD(day, -@In_AnzTage, GETDATE())
 END
 GO
@@ -5729,4 +5719,159 @@ CREATE TABLE KD_MakrosZeilen ([MakroID] int NOT NULL, [ZeilenNr] smallint NOT NU
 GO
 IF OBJECT_ID(N'dbo.KD_FälligkeitenArten') IS NULL
 CREATE TABLE KD_FälligkeitenArten ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] nvarchar(255) NULL)
+GO
+
+-- 006: KD_Arbeitsaufträge_StapelErzeugen without a recursive WITH before INSERT and an UPDATE through an alias,
+-- which the SQL Server stand-in does not run.
+ALTER PROCEDURE [dbo].[KD_Arbeitsaufträge_StapelErzeugen] @RechnerID nvarchar(50), @StapelVerwendung int = 0, @Typ int = 1, @FällTyp int = 0, @Anhängen bit = 0,
+    @FilterID int = -1, @RegieFeldTyp int = 1, @FälligDatumVon datetime = NULL, @FälligDatumBis datetime = NULL, @FälligBezeichnung nvarchar(255) = N'%',
+    @AusstattungsNr int = -1, @SuchnameVon nvarchar(255) = N'%', @SuchnameBis nvarchar(255) = N'%', @Name1Von nvarchar(255) = N'%', @Name1Bis nvarchar(255) = N'%',
+    @NummerVon int = 0, @NummerBis int = 2147483647, @StrasseVon nvarchar(255) = N'%', @StrasseBis nvarchar(255) = N'%', @PLZVon nvarchar(255) = N'%',
+    @PLZBis nvarchar(255) = N'%', @Ort nvarchar(255) = N'%', @SelektionAktiv bit = 0, @SelektionSQLKrit nvarchar(max) = N'', @Bemerkung nvarchar(255) = N'%',
+    @Markiert bit = 0, @AusstattungsZeile int = -1, @AusstattungsSpalte int = -1, @AusstattungsVergleichOption int = -1,
+    @AusstattungVergleichMit nvarchar(255) = N'%', @AusstattungVon nvarchar(255) = N'%', @AusstattungBis nvarchar(255) = N'%',
+    @VertragAbschlussVon datetime = NULL, @VertragAbschlussBis datetime = NULL, @VertragEndeVon datetime = NULL, @VertragEndeBis datetime = NULL,
+    @VertragBezeichnung nvarchar(255) = N'%', @UmsatzNettoVon float = 0, @UmsatzNettoBis float = 0, @UmsatzDatumVon datetime = NULL,
+    @UmsatzDatumBis datetime = NULL, @UmsatzInclFremd bit = 0, @SQLFelder nvarchar(max) = N'', @SQLFelderSelect nvarchar(max) = N'',
+    @SQLInteressen nvarchar(max) = N'', @SQLSortierung nvarchar(max) = N'', @ErweitertUnterGruppe int = -1, @ErweitertFilterTyp int = 0,
+    @ErweitertFilterAktiv bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF @Anhängen = 0 DELETE FROM KD_Temp_AdressenArbeitsaufträge WHERE RechnerID = @RechnerID
+    IF @FälligDatumVon IS NULL SET @FälligDatumVon = '19000101'
+    IF @FälligDatumBis IS NULL SET @FälligDatumBis = '29991231'
+    -- The nodes below each customer (KD_Baum: address > installation > due dates), down to the next address.
+    CREATE TABLE #KDUnter (BaumID int, AdrNummer int, Typ int)
+    INSERT INTO #KDUnter (BaumID, AdrNummer, Typ) SELECT BaumID, ObjektID, Typ FROM KD_Baum WHERE Typ = 1
+    DECLARE @Vorher int = -1, @Jetzt int = 0
+    WHILE @Jetzt > @Vorher
+    BEGIN
+        SET @Vorher = (SELECT COUNT(*) FROM #KDUnter)
+        INSERT INTO #KDUnter (BaumID, AdrNummer, Typ) SELECT b.BaumID, u.AdrNummer, b.Typ FROM KD_Baum b INNER JOIN #KDUnter u ON b.ParentID = u.BaumID
+            WHERE b.Typ <> 1 AND NOT EXISTS (SELECT 1 FROM #KDUnter x WHERE x.BaumID = b.BaumID)
+        SET @Jetzt = (SELECT COUNT(*) FROM #KDUnter)
+    END
+    CREATE TABLE #KDAnlagen (BaumID int, AdrNummer int)
+    INSERT INTO #KDAnlagen (BaumID, AdrNummer) SELECT u.BaumID, u.AdrNummer FROM #KDUnter u
+        INNER JOIN Adressen a ON a.Gruppe = 1 AND a.Nummer = u.AdrNummer
+        WHERE u.Typ = 2 AND a.Nummer >= @NummerVon AND a.Nummer <= @NummerBis
+        AND (@SuchnameVon = N'%' OR a.SuchName >= @SuchnameVon) AND (@SuchnameBis = N'%' OR a.SuchName <= @SuchnameBis)
+        AND (@Name1Von = N'%' OR a.Name1 >= @Name1Von) AND (@Name1Bis = N'%' OR a.Name1 <= @Name1Bis)
+        AND (@StrasseVon = N'%' OR a.[Straße] >= @StrasseVon) AND (@StrasseBis = N'%' OR a.[Straße] <= @StrasseBis)
+        AND (@PLZVon = N'%' OR a.PLZ >= @PLZVon) AND (@PLZBis = N'%' OR a.PLZ <= @PLZBis)
+        AND ISNULL(a.Ort, N'') LIKE @Ort AND (@Bemerkung = N'%' OR CAST(a.Bemerkung AS nvarchar(max)) LIKE @Bemerkung)
+        AND (@Markiert = 0 OR a.Markiert = 1)
+    IF @Typ IN (1, 3)
+        INSERT INTO KD_Temp_AdressenArbeitsaufträge (RechnerID, Selektiert, [Übergeben], AdrGruppe, AdrNummer, AusstattungsNummer, BaumID, MakroID,
+            AusstattungsBezeichnung, [FällID], VertragsID, [Fälligkeit], [Fälligkeit hochzählen], FälligkeitsBezeichnung, Wartung, Rechnung, Intervall, Suchname, UnterGruppe, Anrede, Name1, Name2, Name3, [Straße], Land, PLZ, Ort, Telefon, Fax, eMail, Website, Briefanrede, [zuHänden], BankName, IBAN, BIC, BLZ, BankKontoNummer, KontoInhaber)
+        SELECT @RechnerID, 1, 0, 1, k.AdrNummer, an.AnlageID, k.BaumID, an.MakroID, an.Bezeichnung, f.FälligkeitsID, f.VertragsID, f.[Fälligkeit], 1,
+            f.Bezeichnung, f.Wartung, f.Rechnung, f.Intervall,
+            a.SuchName, a.UnterGruppe, a.Anrede, a.Name1, a.Name2, a.Name3, a.[Straße], a.Land, a.PLZ, a.Ort, a.Telefon, a.Fax, a.eMail, a.Website, a.Briefanrede, a.[zuHänden], a.BankName, a.IBAN, a.BIC, a.BLZ, a.BankKontoNummer, a.KontoInhaber
+        FROM #KDAnlagen k INNER JOIN Adressen a ON a.Gruppe = 1 AND a.Nummer = k.AdrNummer INNER JOIN KD_Baum ab ON ab.BaumID = k.BaumID INNER JOIN KD_Anlagen an ON an.AnlageID = ab.ObjektID
+            INNER JOIN KD_Baum fb ON fb.ParentID = k.BaumID AND fb.Typ = 4 INNER JOIN KD_Fälligkeiten f ON f.BaumID = fb.BaumID
+        WHERE f.[Fälligkeit] >= @FälligDatumVon AND f.[Fälligkeit] <= @FälligDatumBis AND ISNULL(f.Bezeichnung, N'') LIKE @FälligBezeichnung
+            AND (@FällTyp = 0 OR (@FällTyp = 1 AND f.Wartung = 1) OR (@FällTyp = 2 AND f.Rechnung = 1))
+        ORDER BY f.[Fälligkeit], k.AdrNummer
+    ELSE
+        INSERT INTO KD_Temp_AdressenArbeitsaufträge (RechnerID, Selektiert, [Übergeben], AdrGruppe, AdrNummer, AusstattungsNummer, BaumID, MakroID,
+            AusstattungsBezeichnung, Suchname, UnterGruppe, Anrede, Name1, Name2, Name3, [Straße], Land, PLZ, Ort, Telefon, Fax, eMail, Website, Briefanrede, [zuHänden], BankName, IBAN, BIC, BLZ, BankKontoNummer, KontoInhaber)
+        SELECT @RechnerID, 1, 0, 1, k.AdrNummer, an.AnlageID, k.BaumID, an.MakroID, an.Bezeichnung,
+            a.SuchName, a.UnterGruppe, a.Anrede, a.Name1, a.Name2, a.Name3, a.[Straße], a.Land, a.PLZ, a.Ort, a.Telefon, a.Fax, a.eMail, a.Website, a.Briefanrede, a.[zuHänden], a.BankName, a.IBAN, a.BIC, a.BLZ, a.BankKontoNummer, a.KontoInhaber
+        FROM #KDAnlagen k INNER JOIN Adressen a ON a.Gruppe = 1 AND a.Nummer = k.AdrNummer INNER JOIN KD_Baum ab ON ab.BaumID = k.BaumID INNER JOIN KD_Anlagen an ON an.AnlageID = ab.ObjektID
+        ORDER BY k.AdrNummer
+    DROP TABLE #KDAnlagen
+    DROP TABLE #KDUnter
+END
+GO
+
+-- 036_QuateroMareon: the Mareon portal's lists, one per computer (RechnerID), filled by MareonConnect
+-- (companies, orders, invoices, attachments, fixed-price agreements and their rebates/surcharges),
+-- the time reports' list (SbConnect), and the portal company of a small order head.
+IF OBJECT_ID(N'dbo.Mareon_UnternehmensListe') IS NULL
+CREATE TABLE Mareon_UnternehmensListe ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerID] nvarchar(100) NOT NULL,
+    [UNR] nvarchar(256) NULL, [PN] nvarchar(50) NULL, [SubUNR] nvarchar(19) NULL, [Bezeichnung] nvarchar(255) NULL,
+    [FesteStornierungsgruende] bit NULL, [Stornierungsgruende] nvarchar(max) NULL, [AlleFPAKatalogeLesen] bit NULL,
+    [benutztSubUnternehmensNr] bit NULL, [ZahlungsZielDeaktiviert] bit NULL, [VorbehaltStatusAktiviert] bit NULL,
+    [AuftragParkenAktiviert] bit NULL, [SignaturAktiviert] bit NULL, [ArchivAktiviert] bit NULL, [SkontoDeaktiviert] bit NULL,
+    [RabattDeaktiviert] bit NULL, [FPAMitRabattAktiviert] bit NULL, [RechnungOhneErledigt] bit NULL)
+GO
+IF OBJECT_ID(N'dbo.Mareon_AuftragsListe') IS NULL
+CREATE TABLE Mareon_AuftragsListe ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerID] nvarchar(100) NOT NULL,
+    [UNR] nvarchar(256) NULL, [PN] nvarchar(50) NULL, [SubUNR] nvarchar(19) NULL, [AuftragsNr] nvarchar(30) NULL,
+    [AnzeigeAuftragsNr] nvarchar(30) NULL, [AuftragsStatus] nvarchar(40) NULL, [AuftragsTyp] nvarchar(40) NULL, [Telefonisch] bit NULL,
+    [ErteiltAm] datetime NULL, [LetzteAenderung] datetime NULL, [Schaetzkosten] float NULL, [AuftragsInfo] nvarchar(max) NULL,
+    [VorgangsNr] nvarchar(10) NULL)
+GO
+IF OBJECT_ID(N'dbo.Mareon_RechnungsListe') IS NULL
+CREATE TABLE Mareon_RechnungsListe ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerID] nvarchar(100) NOT NULL,
+    [UNR] nvarchar(256) NULL, [SubUNR] nvarchar(19) NULL, [invoiceMareonId] nvarchar(50) NULL, [invoiceErpId] nvarchar(50) NULL,
+    [clientId] nvarchar(50) NULL, [RechnungsStatus] nvarchar(40) NULL, [LetzteAenderung] datetime NULL, [RechnungsTyp] nvarchar(40) NULL,
+    [Bruttobetrag] float NULL)
+GO
+IF OBJECT_ID(N'dbo.Mareon_AttachmentListe') IS NULL
+CREATE TABLE Mareon_AttachmentListe ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerID] nvarchar(100) NOT NULL,
+    [invoiceMareonId] nvarchar(50) NULL, [AuftragsNr] nvarchar(30) NULL, [Auswahl] bit NULL, [Name] nvarchar(255) NULL,
+    [AttachmentID] int NULL, [AktuelleVersion] int NULL, [Erstellt] datetime NULL, [LetzteÄnderung] datetime NULL,
+    [Gelöscht] bit NULL, [IsReadOnly] bit NULL)
+GO
+IF OBJECT_ID(N'dbo.Mareon_FestpreisNamensListe') IS NULL
+CREATE TABLE Mareon_FestpreisNamensListe ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerID] nvarchar(100) NOT NULL,
+    [UNR] nvarchar(256) NULL, [SubUNR] nvarchar(19) NULL, [PN] nvarchar(50) NULL, [Festpreisabkommen] nvarchar(100) NULL)
+GO
+IF OBJECT_ID(N'dbo.Mareon_FestpreisListe') IS NULL
+CREATE TABLE Mareon_FestpreisListe ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerID] nvarchar(100) NOT NULL,
+    [UNR] nvarchar(256) NULL, [SubUNR] nvarchar(19) NULL, [Festpreisabkommen] nvarchar(100) NULL, [KeyNummer] nvarchar(50) NULL,
+    [Kurztext] nvarchar(255) NULL, [Langtext] nvarchar(max) NULL, [Preis] float NULL, [Einheit] nvarchar(20) NULL, [Typ] nvarchar(20) NULL,
+    [GültigVon] datetime NULL, [GültigBis] datetime NULL)
+GO
+IF OBJECT_ID(N'dbo.Mareon_FestpreisAbschlagsListe') IS NULL
+CREATE TABLE Mareon_FestpreisAbschlagsListe ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerID] nvarchar(100) NOT NULL,
+    [UNR] nvarchar(256) NULL, [SubUNR] nvarchar(19) NULL, [FestPreisabkommen] nvarchar(100) NULL, [Typ] nvarchar(1) NULL,
+    [Limit] float NULL, [Betrag] float NULL)
+GO
+IF OBJECT_ID(N'dbo.StundenberichtListe') IS NULL
+CREATE TABLE StundenberichtListe ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerID] nvarchar(100) NOT NULL,
+    [eMailID] nvarchar(100) NULL, [Datum] datetime NULL, [Von] nvarchar(255) NULL, [Status] int NULL, [XML_Dateiname] nvarchar(255) NULL,
+    [PDF_Dateiname] nvarchar(255) NULL, [PDF_Groesse] int NULL)
+GO
+ALTER TABLE KleinteilKopf ADD [Mareon_UNR] nvarchar(256) NULL
+GO
+ALTER TABLE KleinteilKopf ADD [Mareon_PN] nvarchar(50) NULL
+GO
+
+-- Number ranges (049 Nummernkreise.NeueNummer, used by 036's small orders and others):
+-- NummernKreise_NeueNummerHolen gives the number after the last one of kind @Art (the kind's name in
+-- capitals, VORGANG for the small orders) of client @Kasse; NummernKreise_NummerChecken tells
+-- whether a number is already an order's number, invoice, order or offer number (other than
+-- those of order @VorgangsNummer).
+CREATE PROCEDURE [dbo].[NummernKreise_NeueNummerHolen] @Art nvarchar(50), @Kasse int
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Letzte nvarchar(20)
+    SELECT @Letzte = CASE @Art WHEN 'VORGANG' THEN VorgangsNummer WHEN 'RECHNUNG' THEN RechnungsNummer WHEN 'WARTUNGSRECHNUNG' THEN RechnungsNummer
+        WHEN 'ANGEBOT' THEN AngebotsNummer WHEN 'AUFTRAG' THEN AuftragsNummer WHEN 'LIEFERSCHEIN' THEN LieferscheinNummer
+        WHEN 'GUTSCHRIFT' THEN GutschriftsNummer WHEN 'ARBEITSAUFTRAG' THEN ArbeitsAuftragsNummer WHEN 'ONLINE' THEN OnlineNummer
+        WHEN 'WARTUNGSAUFTRAG' THEN WartungsAuftragsNummer WHEN 'KASSENGUTSCHRIFT' THEN KassenGutschriftNummer
+        WHEN 'BESTELLUNG' THEN BestellVorgangsNummer WHEN 'PREISSPIEGEL' THEN PreisSpiegelNummer WHEN 'KASSENBELEG' THEN KassenBeleg
+        WHEN 'PROJEKTAUFTRAG' THEN ProjektauftragsNummer WHEN 'KREDITORENBELEG' THEN KreditorenBelegNummer END
+    FROM Nummernkreise WHERE Mandant = @Kasse
+    SELECT CAST(CAST(ISNULL(@Letzte, '0') AS int) + 1 AS nvarchar(20)) AS NeueNummer, '0' AS Fehler
+END
+GO
+CREATE PROCEDURE [dbo].[NummernKreise_NummerChecken] @Art nvarchar(50), @Nummer nvarchar(20), @VorgangsNummer nvarchar(20)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Eigene nvarchar(20) = ISNULL(@VorgangsNummer, '')
+    DECLARE @Rechnung bit = CASE WHEN EXISTS (SELECT Nummer FROM KleinteilKopf WHERE RechnungNummer = @Nummer AND Nummer <> @Eigene) THEN 1 ELSE 0 END
+    DECLARE @Vorgang bit = CASE WHEN EXISTS (SELECT Nummer FROM KleinteilKopf WHERE Nummer = @Nummer) THEN 1 ELSE 0 END
+    DECLARE @Auftrag bit = CASE WHEN EXISTS (SELECT Nummer FROM KleinteilKopf WHERE AuftragsNummer = @Nummer AND Nummer <> @Eigene) THEN 1 ELSE 0 END
+    DECLARE @Angebot bit = CASE WHEN EXISTS (SELECT Nummer FROM KleinteilKopf WHERE AngebotsNummer = @Nummer AND Nummer <> @Eigene) THEN 1 ELSE 0 END
+    SELECT @Nummer AS Nummer,
+        CASE WHEN @Rechnung = 1 THEN 'RechnungNummer' WHEN @Vorgang = 1 THEN 'Nummer' WHEN @Auftrag = 1 THEN 'AuftragsNummer' WHEN @Angebot = 1 THEN 'AngebotsNummer' ELSE '' END AS Feld,
+        @Rechnung AS RechnungsNummerFound, @Vorgang AS VorgangsNummerFound, @Auftrag AS AuftragsNummerFound, @Angebot AS AngebotsNummerFound,
+        0 AS PreisListenFound, 0 AS PreisSpiegelFound
+END
 GO

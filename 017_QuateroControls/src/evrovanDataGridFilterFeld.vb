@@ -10,7 +10,7 @@ Imports Quatero.Basis.FormsCore
 ''' EvrovanDGVEnableFilterOwnData the owner gets EvrovanColumnFilteringStarted and filters its own
 ''' data; otherwise the grid's bound rows are filtered by all column filters together.
 ''' </summary>
-Public Class evrovanDataGridFilterFeld
+Partial Public Class evrovanDataGridFilterFeld
     Inherits DataGridViewColumnHeaderCell
 
     Private Const MarkeBreite As Integer = 12

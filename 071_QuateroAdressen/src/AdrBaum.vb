@@ -248,7 +248,7 @@ Public Class AdrBaum
                     letzteSuche = New PopUpLetzteAufrufe(RegistrySection.Personal, AdrBaum.LAST_PERSONAL_KEY)
                 End If
 
-                letzteSuche.AddElement(UtilString.NZ(adrBaumRes(0).Nummer))
+                letzteSuche.AddElement(UtilString.NZ(adrBaumRes.First.Nummer))
 
             End If
 
@@ -289,7 +289,7 @@ Public Class AdrBaum
                 letzterKunde = New PopUpLetzteAufrufe(RegistrySection.Personal, AdrBaum.LAST_PERSONAL_KEY)
             End If
 
-            letzterKunde.AddElement(UtilString.NZ(adrs(0).Nummer))
+            letzterKunde.AddElement(UtilString.NZ(adrs.First.Nummer))
 
         End If
 
@@ -346,7 +346,7 @@ Public Class AdrBaum
         m_BackgroundWorkerBaum.RunWorkerAsync(adrList)
 
         If adrList.Count > 0 Then
-            Me.ShowAdressKopfAndDetails(adrList(0))
+            Me.ShowAdressKopfAndDetails(adrList.First)
         End If
 
     End Sub
@@ -853,10 +853,10 @@ Public Class AdrBaum
 
         If Not m_AdrMain.AdresseModulBearbeitenErlaubt Then Exit Sub
 
-        If m_AdrMain.SupportModusAktiv AndAlso Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.SupportModusAdresseLoeschen, True) Then Exit Sub
+        If m_AdrMain.SupportModusAktiv AndAlso Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.AdressenBearbeitenLöschen, True) Then Exit Sub
 
-        If EvrovanMsgBox.Show("Adresse " & m_SelAdresse.Nummer & " wirklich löschen?", EvrovanMsgBoxStyle.YesNo + EvrovanMsgBoxStyle.Exclamation + EvrovanMsgBoxStyle.DefaultButton2,
-                           "Löschen", "Nicht löschen", "Adressen", "AdrLöschen", "Bestätigung") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Adresse " & m_SelAdresse.Nummer & " wirklich löschen?", EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.PictureExclamation + EvrovanMsgBoxStyle.DefaultButtonNo,
+                           "Löschen", "Nicht löschen", "Adressen", "AdrLöschen", "Bestätigung") = EvrovanMsgBoxResult.EvrovanYes Then
 
             If m_SelAdresse.Löschen Then
                 Me.LetzteSuchAuswahlAnzeigen()
@@ -1166,9 +1166,9 @@ Public Class AdrBaum
         End If
 
         Ergebnis = EvrovanMsgBox.Show("Sie möchten die Adresse '" & m_SelAdresse.Nummer & " " & m_SelAdresse.SuchName & "' mit '" & ZielAdr.Nummer & " " & ZielAdr.SuchName & "' zusammenführen." & vbNewLine &
-                                   "Hierbei gehen Teile der Adresse '" & ZielAdr.Nummer & " " & ZielAdr.SuchName & "' verloren", EvrovanMsgBoxStyle.YesNo, "Zusammenführen", "Nicht zusammenführen", "Adresse zusammenführen")
+                                   "Hierbei gehen Teile der Adresse '" & ZielAdr.Nummer & " " & ZielAdr.SuchName & "' verloren", EvrovanMsgBoxStyle.ButtonYesNo, "Zusammenführen", "Nicht zusammenführen", "Adresse zusammenführen")
 
-        If Ergebnis = EvrovanMsgBoxResult.Yes Then
+        If Ergebnis = EvrovanMsgBoxResult.EvrovanYes Then
             Adresse.NummerÄndern(Adresse.NummerÄndernOption.AdressenZusammenführen, m_SelAdresse, New Adresse(ZielAdr.Nummer, ZielAdr.Gruppe))
         End If
 
@@ -1177,7 +1177,7 @@ Public Class AdrBaum
     Protected Sub popUp_TerminErstellen_Click(ByVal sender As Object, ByVal e As EventArgs)
 
         If m_SelAdresse Is Nothing Then Exit Sub
-        Terminplaner.Allgemein.tpConnect.OpenTerminplanerTerminAnlegen_Kunde(m_SelAdresse.Nummer, "", #12/31/1899#)
+        tpConnect.OpenTerminplanerTerminAnlegen_Kunde(m_SelAdresse.Nummer, "", #12/31/1899#)
 
     End Sub
 
@@ -1226,7 +1226,7 @@ Public Class AdrBaum
     End Sub
 
     Protected Sub popUp_MobileDaten_Click(ByVal sender As Object, ByVal e As EventArgs)
-        ProgramOptionsAufruf.OpenProgramOptions("Adressen", "Mobile Daten", "Konfiguration", Nothing, False, Nothing, ProgramOptionsNavBaum.Mobile)
+        ProgramOptionsAufruf.OpenProgramOptions("Adressen", "Mobile Daten", "Konfiguration", Nothing, False, Nothing, ProgramOptionsNavBaum.Evrovan)
     End Sub
 
 #End Region
@@ -1314,7 +1314,7 @@ Public Class AdrBaum
                     m_KDBaumProvider.BearbeitenStatus = True
                 End If
 
-                m_KDBaumProvider.ShowAdresse(New Adresse(Node.Nummer))
+                m_KDBaumProvider.ShowAdresse(New Adresse(Node.Nummer, m_Gruppe))
                 m_AdrMain.Cursor = Cursors.Default
 
                 If Node.Nummer <> 0 Then
@@ -1349,7 +1349,7 @@ Public Class AdrBaum
                     m_KISBaumProvider.BearbeitenStatus = True
                 End If
 
-                m_KISBaumProvider.ShowAdresse(New Adresse(Node.Nummer))
+                m_KISBaumProvider.ShowAdresse(New Adresse(Node.Nummer, m_Gruppe))
                 m_AdrMain.Cursor = Cursors.Default
 
                 If Node.Nummer <> 0 Then
@@ -1459,15 +1459,15 @@ Public Class AdrBaum
                 If frmNotes.IsLogAktiv Then
 
                     Dim result As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Es ist ein Logeintrag aktiv, soll die Adresse neu geöffnet werden?",
-                                                                      EvrovanMsgBoxStyle.YesNoCancel, "Neu öffnen", "Wechseln", "AdrBaum", "LgLauftWechsel", "Logeintrag")
+                                                                      EvrovanMsgBoxStyle.ButtonYesNoCustum, "Neu öffnen", "Wechseln", "AdrBaum", "LgLauftWechsel", "Logeintrag")
 
-                    If result = EvrovanMsgBoxResult.Yes Then
+                    If result = EvrovanMsgBoxResult.EvrovanYes Then
                         'Adresse in neuem Fenster öffnen
                         Dim frmAdressverwaltung As AdrMain = AdrConnect.AdressenNeuÖffnen(m_Gruppe)
                         'Adresse nachladen...
                         frmAdressverwaltung.AdrBaum.ShowDetailForm(Nummer, AdressDetailOpt, Params)
                         Exit Sub
-                    ElseIf result = EvrovanMsgBoxResult.Cancel Then
+                    ElseIf result = EvrovanMsgBoxResult.EvrovanCancel Then
                         Exit Sub
                     End If
 
@@ -1713,7 +1713,7 @@ Public Class AdrBaum
         m_KISNeuAktiv = KundenInfoSystem.Allgemein.KISConnect.IsKISNeuAktiv
 
         _IsKundendienstRegistriert = Me.IsKundendienstRegistriert()
-        _IsKISZugriffErlaubt = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.ModulKISBenutzen, False)
+        _IsKISZugriffErlaubt = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.KIS, False)
         _KDBaumFälligMeldungAktiv = VorgabeBool.GetVorgabewert("KDFälligkeitenMelden", False)
 
         _AdrExternAufruf_AnwendungsPfad = RegistryStr.GetSetting(RegistrySection.Adressen, "AdrExternAufruf_AnwendungsPfad")
@@ -1735,7 +1735,7 @@ Public Class AdrBaum
 
 
         If registriert Then
-            registriert = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.ModulKundendienstBenutzen, False)
+            registriert = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Zusatzmodul_Kundendienst, False)
         Else
             registriert = False
         End If
@@ -1767,12 +1767,12 @@ Public Class AdrBaum
                 If VorgabeDouble.GetVorgabewert("EvrovanModul_Kundendienst", 10) = 10 Then
                     App.AccessApplication.Run("OpenKundendienst", m_SelAdresse.Nummer, 0)
                 ElseIf Registrierung.ModulFreigeschalten(Registrierung.Modul.Kundendienst) Then
-                    isRegistriert = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.ModulKundendienstBenutzen, True)
+                    isRegistriert = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Zusatzmodul_Kundendienst, True)
                 End If
             Else
                 'Online
                 If RegistrierungOnline.ModulFreigeschalten(Registrierung.Modul.Kundendienst) Then
-                    isRegistriert = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.ModulKundendienstBenutzen, True)
+                    isRegistriert = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Zusatzmodul_Kundendienst, True)
                 End If
             End If
 
@@ -1796,7 +1796,7 @@ Public Class AdrBaum
     Public Sub OpenKIS()
 
         If m_SelAdresse Is Nothing Then Exit Sub
-        If Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.ModulKISBenutzen, True) Then Exit Sub
+        If Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.KIS, True) Then Exit Sub
 
         If KundenInfoSystem.Allgemein.KISConnect.IsKISNeuAktiv Then
             If _CurrentAnzeigeKISForm Is Nothing OrElse Not _CurrentAnzeigeKISForm.Visible Then

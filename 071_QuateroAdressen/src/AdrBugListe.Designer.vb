@@ -315,7 +315,7 @@ Partial Class AdrBugListe
         Me.grdBugs.EvrovanDGVColsNotInvisible = New String() {"ID", "Erledigt"}
         Me.grdBugs.EvrovanDGVEditColumns = Nothing
         Me.grdBugs.EvrovanDGVRegistryKey = "AdrBugListe_grdBugs"
-        Me.grdBugs.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.InVariableFalschUser
+        Me.grdBugs.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdBugs.EvrovanDGVStyle = True
         Me.grdBugs.TabIndex = 18
         '
@@ -472,7 +472,7 @@ Partial Class AdrBugListe
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormTabWithEnterEnabled = True
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.InVariableFalschUser
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.Text = "Bugliste"
         Me.Menue.ResumeLayout(False)
         Me.Menue.PerformLayout()

@@ -231,9 +231,9 @@ Public Class AdrBugListe
     End Sub
     Private Sub btnLoeschen_Click(sender As Object, e As EventArgs) Handles btnLoeschen.Click
 
-        Dim Answer As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Aktuellen Datensatz wirklich löschen?", EvrovanMsgBoxStyle.Question Or EvrovanMsgBoxStyle.SystemModal Or EvrovanMsgBoxStyle.YesNo, "Löschen", "Nicht löschen", "AdrBugliste", "Löschen", "Frage")
+        Dim Answer As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Aktuellen Datensatz wirklich löschen?", EvrovanMsgBoxStyle.PictureInformation Or EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Nicht löschen", "AdrBugliste", "Löschen", "Frage")
 
-        If Answer = EvrovanMsgBoxResult.Yes Then
+        If Answer = EvrovanMsgBoxResult.EvrovanYes Then
             If bsBugs.Count > 0 Then
 
                 bsBugs.RemoveCurrent()

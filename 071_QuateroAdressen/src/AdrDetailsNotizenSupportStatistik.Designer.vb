@@ -95,7 +95,7 @@ Partial Class AdrDetailsNotizenSupportStatistik
         Me.grdSupportStatistik.EvrovanDGVEditColumns = Nothing
         Me.grdSupportStatistik.EvrovanDGVNoCellMoveInEditModeOnEnter = True
         Me.grdSupportStatistik.EvrovanDGVRegistryKey = "AdrSupStat_grdStat"
-        Me.grdSupportStatistik.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.AllAndReloadColumns
+        Me.grdSupportStatistik.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdSupportStatistik.EvrovanDGVShowColumnsMenue = False
         Me.grdSupportStatistik.TabIndex = 1
         '
@@ -216,7 +216,7 @@ Partial Class AdrDetailsNotizenSupportStatistik
         Me.txtKundenNr.EvrovanDataBoundProzentBox = False
         Me.txtKundenNr.EvrovanFormatEnabled = False
         Me.txtKundenNr.EvrovanFormatString = "#,##0.00"
-        Me.txtKundenNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.None
+        Me.txtKundenNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtKundenNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtKundenNr.EvrovanOnFocusTextSelected = False
         Me.txtKundenNr.EvrovanProzentAusgabeAktivieren = False
@@ -271,7 +271,7 @@ Partial Class AdrDetailsNotizenSupportStatistik
         Me.dtpAnlageDatumBis.Location = New System.Drawing.Point(227, 49)
         Me.dtpAnlageDatumBis.Name = "dtpAnlageDatumBis"
         Me.dtpAnlageDatumBis.Size = New System.Drawing.Size(121, 20)
-        Me.dtpAnlageDatumBis.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.None
+        Me.dtpAnlageDatumBis.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Standard
         Me.dtpAnlageDatumBis.TabIndex = 52
         Me.dtpAnlageDatumBis.Value = New Date(2019, 8, 6, 0, 0, 0, 0)
         Me.dtpAnlageDatumBis.ValueChangedCallback = Nothing
@@ -283,7 +283,7 @@ Partial Class AdrDetailsNotizenSupportStatistik
         Me.dtpAnlageDatumVon.Location = New System.Drawing.Point(84, 49)
         Me.dtpAnlageDatumVon.Name = "dtpAnlageDatumVon"
         Me.dtpAnlageDatumVon.Size = New System.Drawing.Size(121, 20)
-        Me.dtpAnlageDatumVon.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.None
+        Me.dtpAnlageDatumVon.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Standard
         Me.dtpAnlageDatumVon.TabIndex = 51
         Me.dtpAnlageDatumVon.Value = New Date(2019, 8, 6, 0, 0, 0, 0)
         Me.dtpAnlageDatumVon.ValueChangedCallback = Nothing

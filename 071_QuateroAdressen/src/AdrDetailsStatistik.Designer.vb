@@ -133,7 +133,7 @@ Partial Class AdrDetailsStatistik
         Me.btnEingrenzStatistikAktualisieren.Location = New System.Drawing.Point(480, 17)
         Me.btnEingrenzStatistikAktualisieren.Name = "btnEingrenzStatistikAktualisieren"
         Me.btnEingrenzStatistikAktualisieren.Size = New System.Drawing.Size(141, 24)
-        Me.btnEingrenzStatistikAktualisieren.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normal
+        Me.btnEingrenzStatistikAktualisieren.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnEingrenzStatistikAktualisieren.EvrovanClickOnEnter = False
         Me.btnEingrenzStatistikAktualisieren.EvrovanImageKey = ""
         Me.btnEingrenzStatistikAktualisieren.TabIndex = 68
@@ -195,7 +195,7 @@ Partial Class AdrDetailsStatistik
         Me.txtMahnstufeDs.EvrovanDataBoundProzentBox = False
         Me.txtMahnstufeDs.EvrovanFormatEnabled = True
         Me.txtMahnstufeDs.EvrovanFormatString = "#,##0.00"
-        Me.txtMahnstufeDs.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.KeineFormatierung
+        Me.txtMahnstufeDs.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtMahnstufeDs.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMahnstufeDs.EvrovanOnFocusTextSelected = False
         Me.txtMahnstufeDs.EvrovanProzentAusgabeAktivieren = False
@@ -216,7 +216,7 @@ Partial Class AdrDetailsStatistik
         Me.txtUmsatzJahre.EvrovanDataBoundProzentBox = False
         Me.txtUmsatzJahre.EvrovanFormatEnabled = False
         Me.txtUmsatzJahre.EvrovanFormatString = "#,##0.00"
-        Me.txtUmsatzJahre.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.KeineFormatierung
+        Me.txtUmsatzJahre.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtUmsatzJahre.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtUmsatzJahre.EvrovanOnFocusTextSelected = False
         Me.txtUmsatzJahre.EvrovanProzentAusgabeAktivieren = False
@@ -237,7 +237,7 @@ Partial Class AdrDetailsStatistik
         Me.txtAnzahlFremd.EvrovanDataBoundProzentBox = False
         Me.txtAnzahlFremd.EvrovanFormatEnabled = False
         Me.txtAnzahlFremd.EvrovanFormatString = "#,##0.00"
-        Me.txtAnzahlFremd.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.KeineFormatierung
+        Me.txtAnzahlFremd.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtAnzahlFremd.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAnzahlFremd.EvrovanOnFocusTextSelected = False
         Me.txtAnzahlFremd.EvrovanProzentAusgabeAktivieren = False
@@ -258,7 +258,7 @@ Partial Class AdrDetailsStatistik
         Me.txtSummeFälligFremd.EvrovanDataBoundProzentBox = False
         Me.txtSummeFälligFremd.EvrovanFormatEnabled = True
         Me.txtSummeFälligFremd.EvrovanFormatString = "#,##0.00"
-        Me.txtSummeFälligFremd.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.KeineFormatierung
+        Me.txtSummeFälligFremd.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtSummeFälligFremd.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSummeFälligFremd.EvrovanOnFocusTextSelected = False
         Me.txtSummeFälligFremd.EvrovanProzentAusgabeAktivieren = False
@@ -279,7 +279,7 @@ Partial Class AdrDetailsStatistik
         Me.txtSummeOffenFremd.EvrovanDataBoundProzentBox = False
         Me.txtSummeOffenFremd.EvrovanFormatEnabled = True
         Me.txtSummeOffenFremd.EvrovanFormatString = "#,##0.00"
-        Me.txtSummeOffenFremd.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.KeineFormatierung
+        Me.txtSummeOffenFremd.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtSummeOffenFremd.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSummeOffenFremd.EvrovanOnFocusTextSelected = False
         Me.txtSummeOffenFremd.EvrovanProzentAusgabeAktivieren = False
@@ -300,7 +300,7 @@ Partial Class AdrDetailsStatistik
         Me.txtSummeBruttoFremd.EvrovanDataBoundProzentBox = False
         Me.txtSummeBruttoFremd.EvrovanFormatEnabled = True
         Me.txtSummeBruttoFremd.EvrovanFormatString = "#,##0.00"
-        Me.txtSummeBruttoFremd.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.KeineFormatierung
+        Me.txtSummeBruttoFremd.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtSummeBruttoFremd.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSummeBruttoFremd.EvrovanOnFocusTextSelected = False
         Me.txtSummeBruttoFremd.EvrovanProzentAusgabeAktivieren = False
@@ -321,7 +321,7 @@ Partial Class AdrDetailsStatistik
         Me.txtSummeNettoFremd.EvrovanDataBoundProzentBox = False
         Me.txtSummeNettoFremd.EvrovanFormatEnabled = True
         Me.txtSummeNettoFremd.EvrovanFormatString = "#,##0.00"
-        Me.txtSummeNettoFremd.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.KeineFormatierung
+        Me.txtSummeNettoFremd.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtSummeNettoFremd.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSummeNettoFremd.EvrovanOnFocusTextSelected = False
         Me.txtSummeNettoFremd.EvrovanProzentAusgabeAktivieren = False
@@ -342,7 +342,7 @@ Partial Class AdrDetailsStatistik
         Me.txtJährlUmsatz.EvrovanDataBoundProzentBox = False
         Me.txtJährlUmsatz.EvrovanFormatEnabled = True
         Me.txtJährlUmsatz.EvrovanFormatString = "#,##0.00"
-        Me.txtJährlUmsatz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.KeineFormatierung
+        Me.txtJährlUmsatz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtJährlUmsatz.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtJährlUmsatz.EvrovanOnFocusTextSelected = False
         Me.txtJährlUmsatz.EvrovanProzentAusgabeAktivieren = False
@@ -363,7 +363,7 @@ Partial Class AdrDetailsStatistik
         Me.txtAnzahlEigen.EvrovanDataBoundProzentBox = False
         Me.txtAnzahlEigen.EvrovanFormatEnabled = False
         Me.txtAnzahlEigen.EvrovanFormatString = "#,##0.00"
-        Me.txtAnzahlEigen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.KeineFormatierung
+        Me.txtAnzahlEigen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtAnzahlEigen.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAnzahlEigen.EvrovanOnFocusTextSelected = False
         Me.txtAnzahlEigen.EvrovanProzentAusgabeAktivieren = False
@@ -384,7 +384,7 @@ Partial Class AdrDetailsStatistik
         Me.txtSummeFälligEigen.EvrovanDataBoundProzentBox = False
         Me.txtSummeFälligEigen.EvrovanFormatEnabled = True
         Me.txtSummeFälligEigen.EvrovanFormatString = "#,##0.00"
-        Me.txtSummeFälligEigen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.KeineFormatierung
+        Me.txtSummeFälligEigen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtSummeFälligEigen.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSummeFälligEigen.EvrovanOnFocusTextSelected = False
         Me.txtSummeFälligEigen.EvrovanProzentAusgabeAktivieren = False
@@ -405,7 +405,7 @@ Partial Class AdrDetailsStatistik
         Me.txtSummeOffenEigen.EvrovanDataBoundProzentBox = False
         Me.txtSummeOffenEigen.EvrovanFormatEnabled = True
         Me.txtSummeOffenEigen.EvrovanFormatString = "#,##0.00"
-        Me.txtSummeOffenEigen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.KeineFormatierung
+        Me.txtSummeOffenEigen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtSummeOffenEigen.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSummeOffenEigen.EvrovanOnFocusTextSelected = False
         Me.txtSummeOffenEigen.EvrovanProzentAusgabeAktivieren = False
@@ -426,7 +426,7 @@ Partial Class AdrDetailsStatistik
         Me.txtSummeBruttoEigen.EvrovanDataBoundProzentBox = False
         Me.txtSummeBruttoEigen.EvrovanFormatEnabled = True
         Me.txtSummeBruttoEigen.EvrovanFormatString = "#,##0.00"
-        Me.txtSummeBruttoEigen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.KeineFormatierung
+        Me.txtSummeBruttoEigen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtSummeBruttoEigen.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSummeBruttoEigen.EvrovanOnFocusTextSelected = False
         Me.txtSummeBruttoEigen.EvrovanProzentAusgabeAktivieren = False
@@ -447,7 +447,7 @@ Partial Class AdrDetailsStatistik
         Me.txtSummeNettoEigen.EvrovanDataBoundProzentBox = False
         Me.txtSummeNettoEigen.EvrovanFormatEnabled = True
         Me.txtSummeNettoEigen.EvrovanFormatString = "#,##0.00"
-        Me.txtSummeNettoEigen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.KeineFormatierung
+        Me.txtSummeNettoEigen.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtSummeNettoEigen.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSummeNettoEigen.EvrovanOnFocusTextSelected = False
         Me.txtSummeNettoEigen.EvrovanProzentAusgabeAktivieren = False
@@ -581,7 +581,7 @@ Partial Class AdrDetailsStatistik
         Me.btnVorschauAdrÖffnen.Location = New System.Drawing.Point(188, 26)
         Me.btnVorschauAdrÖffnen.Name = "btnVorschauAdrÖffnen"
         Me.btnVorschauAdrÖffnen.Size = New System.Drawing.Size(26, 24)
-        Me.btnVorschauAdrÖffnen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.btnVorschauAdrÖffnen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnVorschauAdrÖffnen.EvrovanClickOnEnter = False
         Me.btnVorschauAdrÖffnen.EvrovanImageKey = "Adressen"
         Me.btnVorschauAdrÖffnen.TabIndex = 47
@@ -599,7 +599,7 @@ Partial Class AdrDetailsStatistik
         Me.txtAdrVorschau_Ort.EvrovanDataBoundProzentBox = False
         Me.txtAdrVorschau_Ort.EvrovanFormatEnabled = False
         Me.txtAdrVorschau_Ort.EvrovanFormatString = "#,##0.00"
-        Me.txtAdrVorschau_Ort.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.KeineFormatierung
+        Me.txtAdrVorschau_Ort.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtAdrVorschau_Ort.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAdrVorschau_Ort.EvrovanOnFocusTextSelected = False
         Me.txtAdrVorschau_Ort.EvrovanProzentAusgabeAktivieren = False
@@ -619,7 +619,7 @@ Partial Class AdrDetailsStatistik
         Me.txtAdrVorschau_PLZ.EvrovanDataBoundProzentBox = False
         Me.txtAdrVorschau_PLZ.EvrovanFormatEnabled = False
         Me.txtAdrVorschau_PLZ.EvrovanFormatString = "#,##0.00"
-        Me.txtAdrVorschau_PLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.KeineFormatierung
+        Me.txtAdrVorschau_PLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtAdrVorschau_PLZ.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAdrVorschau_PLZ.EvrovanOnFocusTextSelected = False
         Me.txtAdrVorschau_PLZ.EvrovanProzentAusgabeAktivieren = False
@@ -639,7 +639,7 @@ Partial Class AdrDetailsStatistik
         Me.txtAdrVorschau_Land.EvrovanDataBoundProzentBox = False
         Me.txtAdrVorschau_Land.EvrovanFormatEnabled = False
         Me.txtAdrVorschau_Land.EvrovanFormatString = "#,##0.00"
-        Me.txtAdrVorschau_Land.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.KeineFormatierung
+        Me.txtAdrVorschau_Land.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtAdrVorschau_Land.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAdrVorschau_Land.EvrovanOnFocusTextSelected = False
         Me.txtAdrVorschau_Land.EvrovanProzentAusgabeAktivieren = False
@@ -670,7 +670,7 @@ Partial Class AdrDetailsStatistik
         Me.txtAdrVorschau_Straße.EvrovanDataBoundProzentBox = False
         Me.txtAdrVorschau_Straße.EvrovanFormatEnabled = False
         Me.txtAdrVorschau_Straße.EvrovanFormatString = "#,##0.00"
-        Me.txtAdrVorschau_Straße.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.KeineFormatierung
+        Me.txtAdrVorschau_Straße.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtAdrVorschau_Straße.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAdrVorschau_Straße.EvrovanOnFocusTextSelected = False
         Me.txtAdrVorschau_Straße.EvrovanProzentAusgabeAktivieren = False
@@ -701,7 +701,7 @@ Partial Class AdrDetailsStatistik
         Me.txtAdrVorschau_Name2.EvrovanDataBoundProzentBox = False
         Me.txtAdrVorschau_Name2.EvrovanFormatEnabled = False
         Me.txtAdrVorschau_Name2.EvrovanFormatString = "#,##0.00"
-        Me.txtAdrVorschau_Name2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.KeineFormatierung
+        Me.txtAdrVorschau_Name2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtAdrVorschau_Name2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAdrVorschau_Name2.EvrovanOnFocusTextSelected = False
         Me.txtAdrVorschau_Name2.EvrovanProzentAusgabeAktivieren = False
@@ -732,7 +732,7 @@ Partial Class AdrDetailsStatistik
         Me.txtAdrVorschau_Name1.EvrovanDataBoundProzentBox = False
         Me.txtAdrVorschau_Name1.EvrovanFormatEnabled = False
         Me.txtAdrVorschau_Name1.EvrovanFormatString = "#,##0.00"
-        Me.txtAdrVorschau_Name1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.KeineFormatierung
+        Me.txtAdrVorschau_Name1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtAdrVorschau_Name1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAdrVorschau_Name1.EvrovanOnFocusTextSelected = False
         Me.txtAdrVorschau_Name1.EvrovanProzentAusgabeAktivieren = False
@@ -763,7 +763,7 @@ Partial Class AdrDetailsStatistik
         Me.txtAdrVorschau_Nummer.EvrovanDataBoundProzentBox = False
         Me.txtAdrVorschau_Nummer.EvrovanFormatEnabled = False
         Me.txtAdrVorschau_Nummer.EvrovanFormatString = "#,##0.00"
-        Me.txtAdrVorschau_Nummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.KeineFormatierung
+        Me.txtAdrVorschau_Nummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtAdrVorschau_Nummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAdrVorschau_Nummer.EvrovanOnFocusTextSelected = False
         Me.txtAdrVorschau_Nummer.EvrovanProzentAusgabeAktivieren = False
@@ -1002,7 +1002,7 @@ Partial Class AdrDetailsStatistik
         Me.grdStatistik.EvrovanDGVEditColumns = Nothing
         Me.grdStatistik.EvrovanDGVEnableFilter = True
         Me.grdStatistik.EvrovanDGVRegistryKey = "AdrDetailsStatistik_grdStatistik"
-        Me.grdStatistik.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Keine
+        Me.grdStatistik.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdStatistik.EvrovanDGVStyle = True
         Me.grdStatistik.TabIndex = 0
         '
@@ -1015,7 +1015,7 @@ Partial Class AdrDetailsStatistik
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.FrmAdrStatistik
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.AdressenStatistik
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.grpSummen.ResumeLayout(False)

@@ -74,7 +74,7 @@ Public Class AdrDetailsStatistik
 
         m_Adresse = nAdresse
         m_MainForm = nMainForm
-        m_MainForm.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.FrmAdrStatistik
+        m_MainForm.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.AdressenStatistik
 
         ' The setting is read as text, with "01.01.1900" when none is set; see the check in
         ' ShowAdresse.
@@ -166,9 +166,9 @@ Public Class AdrDetailsStatistik
         grdStatistik.Columns.Item("Quelle").Visible = False
 
         grdStatistik.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.Datum)
-        grdStatistik.SetColumnFormat("Brutto", EvrovanDataGridViewColumnFormat.Waehrung)
-        grdStatistik.SetColumnFormat("Netto", EvrovanDataGridViewColumnFormat.Waehrung)
-        grdStatistik.SetColumnFormat("Offen", EvrovanDataGridViewColumnFormat.Waehrung)
+        grdStatistik.SetColumnFormat("Brutto", EvrovanDataGridViewColumnFormat.Betrag)
+        grdStatistik.SetColumnFormat("Netto", EvrovanDataGridViewColumnFormat.Betrag)
+        grdStatistik.SetColumnFormat("Offen", EvrovanDataGridViewColumnFormat.Betrag)
         grdStatistik.SetColumnFormat("Fällig", EvrovanDataGridViewColumnFormat.Datum)
         grdStatistik.Columns("Mahnstufe").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         grdStatistik.Columns("Ziel").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
@@ -262,12 +262,12 @@ Public Class AdrDetailsStatistik
             Dim VorgangsNummer As String = UtilString.NZ(grdStatistik.SelectedRows(0).Cells("VorgangsNr").Value)
             ' An empty FremdNr marks an own record. The result decides whether the preview is
             ' titled as site or billing address.
-            Dim IsArbeitstellenAdresse As Boolean = IsStringLeer(UtilString.NZ(grdStatistik.SelectedRows(0).Cells("FremdNr").Value))
+            Dim IsArbeitstellenAdresse As Boolean = UtilString.IsStringLeer(UtilString.NZ(grdStatistik.SelectedRows(0).Cells("FremdNr").Value))
             Dim Quelle As Integer = UtilInt.NZ(grdStatistik.SelectedRows(0).Cells("Quelle").Value)
 
 
             ' Rows without VorgangsNr leave the preview unchanged.
-            If IsStringLeer(VorgangsNummer) = False Then
+            If UtilString.IsStringLeer(VorgangsNummer) = False Then
                 Dim vSearchResult As AdrConnect.AdrGetVorgangsAdresseResult = AdrConnect.AdrGetVorgangsAdresse(Quelle, VorgangsNummer, IsArbeitstellenAdresse)
                 AdresseAnzeigen(vSearchResult.ResultAdresse, vSearchResult.IsArbeitsstellenAdresse)
             End If
@@ -309,7 +309,7 @@ Public Class AdrDetailsStatistik
         If m_Adresse IsNot Nothing AndAlso grdStatistik.SelectedRows.Count > 0 AndAlso ZeileAusgewählt Then
             Dim vRechNr As String
             vRechNr = UtilString.NZ(grdStatistik.SelectedRows(0).Cells("RechNr").Value)
-            If Not IsStringLeer(vRechNr) Then
+            If Not UtilString.IsStringLeer(vRechNr) Then
                 ' Brutto of zero or less counts as a credit note; for example -120.00 and 0.00
                 ' both do. The same rule is used in popUp_RechnungsDokumentAufrufen_Click and
                 ' popUp_DocboxSuchen_Click, so keep all three alike.
@@ -329,7 +329,7 @@ Public Class AdrDetailsStatistik
 
         ' Light blue for third-party rows and red text for overdue rows match the legend labels
         ' under the grid. The hidden Überfällig column is read for this.
-        If IsStringLeer(grdStatistik("FremdNr", e.RowIndex).Value) = False Then
+        If UtilString.IsStringLeer(grdStatistik("FremdNr", e.RowIndex).Value) = False Then
             e.CellStyle.BackColor = Color.LightBlue
             e.CellStyle.SelectionBackColor = Color.SkyBlue
         End If
@@ -449,7 +449,7 @@ Public Class AdrDetailsStatistik
             Dim Rechnungsnummer As String = UtilString.NZ(grdStatistik.SelectedRows(0).Cells("RechNr").Value)
             Dim StatistID As Integer = UtilInt.NZ(grdStatistik.SelectedRows(0).Cells("StatistID").Value)
             If EvrovanMsgBox.Show("Statistik Datensatz Rechnung '" & Rechnungsnummer & "' wirklich löschen?", _
-                               EvrovanMsgBoxStyle.eYesNo_JaNein_RedYellowGreen, "Löschen", "Nicht löschen", "Adressen", "Datensatz_löschen", "Bestätigung") = EvrovanMsgBoxResult.eYes Then
+                               EvrovanMsgBoxStyle.ButtonYesNoCustum, "Löschen", "Nicht löschen", "Adressen", "Datensatz_löschen", "Bestätigung") = EvrovanMsgBoxResult.EvrovanYes Then
                 ' The row is deleted by its hidden StatistID, not by the invoice number shown in
                 ' the prompt.
                 AdrConnect.AdressStatistikSatzLöschen(StatistID)
@@ -500,9 +500,9 @@ Public Class AdrDetailsStatistik
     Protected Sub popUp_DebitorAufrufen_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         If grdStatistik.SelectedRows.Count > 0 Then
             ' Leaves only when neither the Debitor nor the Finanzbuchhaltung module is enabled.
-            If Registrierung.ModulFreigeschalten(Registrierung.Modul.eDebitor, False) = False AndAlso _
-                Registrierung.ModulFreigeschalten(Registrierung.Modul.eFinanzbuchhaltung, True) = False Then Exit Sub
-            If ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.DebitorKreditorFiBuAufrufen, True) Then
+            If Registrierung.ModulFreigeschalten(Registrierung.Modul.DebitorenMitMahnwesen, False) = False AndAlso _
+                Registrierung.ModulFreigeschalten(Registrierung.Modul.FIBU, True) = False Then Exit Sub
+            If ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.FIBU, True) Then
                 Dim vDebitorNummer As String
                 ' The invoice number of the row is what is passed to ShowDebitor.
                 vDebitorNummer = UtilString.NZ(grdStatistik.SelectedRows(0).Cells("RechNr").Value)

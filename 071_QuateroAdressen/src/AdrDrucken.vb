@@ -11,7 +11,7 @@ Imports Quatero.Kundendienst.Allgemein
 ''' set. Every print method hands a header DataSet and a data DataSet to
 ''' clsAllgemeinerLLDatenProvider.
 ''' </summary>
-Public Class AdrDrucken
+Partial Public Class AdrDrucken
 
 #Region "Formulartypen-Definitionen"
 
@@ -73,7 +73,7 @@ Public Class AdrDrucken
         Dim DsKopf As DataSet = CreateKopfDataSet_Statistik(Adresse, AdrStatistikSummen)
 
         '2.1 Daten-Daten
-        Dim SqlCmd As SqlCommand = SqlConnector.CreateSqlCommand()
+        Dim SqlCmd As SqlCommand = AdrConnect.SqlConnector.CreateSqlCommand()
         ' The literals form the sample row the template is designed against. Their aliases follow
         ' the DruckStatistik query, so both must be kept in step. TOP 1 FROM Adressen only
         ' supplies one row to carry the literals; an empty Adressen table yields columns without a
@@ -84,7 +84,7 @@ Public Class AdrDrucken
         & " 88.50 As Offen, '18.05.2011' As Fällig, 1 As Mahnstufe, 'Regierechnung' AS Art, " _
         & " 'V20110078' As VorgangsNr, 10887 As FremdNr, 12 As Ziel, 0 As Überfällig, 1025 As StatistID, 1 As Quelle " _
         & " FROM Adressen"
-        Dim DtData As DataTable = SqlConnector.GetData(SqlCmd)
+        Dim DtData As DataTable = AdrConnect.SqlConnector.GetData(SqlCmd)
         Dim DsData As New DataSet()
         DsData.Tables.Add(DtData)
 
@@ -166,7 +166,7 @@ Public Class AdrDrucken
     ByVal nVorlageNr As Integer) As Boolean
 
         Dim objD As New clsDruckAllgemein( _
-        IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Direktdruck), _
+        IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), _
         App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
 
         DruckStatistik(objD, nVorschau, nAdr, nAdrStatistikSummen, nDatumEingrenzung, nVorlageNr)
@@ -185,7 +185,7 @@ Public Class AdrDrucken
         ' Runs before the selection is read from AdrAuswahlStapel below.
         LoadAdressenStatistikStapel()
 
-        Dim SqlCmd As SqlCommand = SqlConnector.CreateSqlCommand()
+        Dim SqlCmd As SqlCommand = AdrConnect.SqlConnector.CreateSqlCommand()
         Dim SqlStr As String = "SELECT Nummer, Gruppe, Anrede, SuchName, Name1, Name2, Straße, Land, PLZ, Ort" _
         & " FROM AdrAuswahlStapel WHERE Auswahl=1 AND RechnerId=@RechnerId"
         ' Without a DruckSortierung there is no ORDER BY, and the row order is up to SQL Server.
@@ -203,15 +203,15 @@ Public Class AdrDrucken
         SqlCmd.CommandText = SqlStr
         ' Limits the selection to the rows of this computer, so selections made on other computers
         ' are not printed.
-        SqlCmd.Parameters.AddWithValue("@RechnerId", SqlConnector.GetSqlComputerId)
-        Dim DtAdr As DataTable = SqlConnector.GetData(SqlCmd)
+        SqlCmd.Parameters.AddWithValue("@RechnerId", AdrConnect.SqlConnector.GetSqlComputerId)
+        Dim DtAdr As DataTable = AdrConnect.SqlConnector.GetData(SqlCmd)
 
         ' An empty selection prints nothing and returns False.
         If DtAdr Is Nothing OrElse DtAdr.Rows.Count <= 0 Then
             Return False
         Else
             Dim objD As New clsDruckAllgemein( _
-            IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Direktdruck), _
+            IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), _
             App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
 
             'Daten Datensatz
@@ -251,7 +251,7 @@ Public Class AdrDrucken
     ByVal nDatumEingrenzung As DateRange, _
     ByVal nVorlageNr As Integer) As Boolean
 
-        Dim SqlCmd As SqlCommand = SqlConnector.CreateSqlCommand()
+        Dim SqlCmd As SqlCommand = AdrConnect.SqlConnector.CreateSqlCommand()
         ' Style 104 formats Datum as dd.mm.yyyy, e.g. 11.05.2011. The ORDER BY uses the
         ' table-qualified AdressenStatistikView.Datum, so rows sort by the date column itself and
         ' not by the text alias of the same name.
@@ -271,7 +271,7 @@ Public Class AdrDrucken
         ' Both bounds are inclusive.
         SqlCmd.Parameters.AddWithValue("@VonDatum", nDatumEingrenzung.Von)
         SqlCmd.Parameters.AddWithValue("@BisDatum", nDatumEingrenzung.Bis)
-        Dim DTDocs As DataTable = SqlConnector.GetData(SqlCmd)
+        Dim DTDocs As DataTable = AdrConnect.SqlConnector.GetData(SqlCmd)
 
         'Kopf Datensatz
         Dim DsKopf As DataSet = CreateKopfDataSet_Statistik(nAdr, nAdrStatistikSummen)
@@ -303,14 +303,14 @@ Public Class AdrDrucken
         Dim DsKopf As DataSet = CreateKopfDataSet_TelefonListe("Telefonliste")
 
         '2.2 Daten-Daten
-        Dim SqlCmd As SqlCommand = SqlConnector.CreateSqlCommand()
+        Dim SqlCmd As SqlCommand = AdrConnect.SqlConnector.CreateSqlCommand()
         ' Sample row with the same aliases as the DruckTelefonListe query.
         SqlCmd.CommandText = "SELECT TOP 1 " _
         & "10889 As AdrNummer, 1 As AdrGruppe, 'Müller' As SuchName, 'Müller, Thomas' As Name1, 'Thomas Müller' As Name2, " _
         & " '97076' As PLZ, 'Würzburg' As Ort, 'Hauptstraße 12' As Straße, 'D' As Land, '0000 100100' As Telefon, '0000 1001030' As Fax, " _
         & " '0000 20020030' As Mobil" _
         & " FROM Adressen "
-        Dim DtData As DataTable = SqlConnector.GetData(SqlCmd)
+        Dim DtData As DataTable = AdrConnect.SqlConnector.GetData(SqlCmd)
         Dim DsData As New DataSet()
         DsData.Tables.Add(DtData)
 
@@ -375,7 +375,7 @@ Public Class AdrDrucken
     ByVal nVorlageNr As Integer, _
     Optional ByVal nDruckSortierung As DruckSortierung = Nothing) As Boolean
 
-        Dim SqlCmd As SqlCommand = SqlConnector.CreateSqlCommand()
+        Dim SqlCmd As SqlCommand = AdrConnect.SqlConnector.CreateSqlCommand()
 
         SqlCmd.CommandText = " SELECT Adressen.Nummer As AdrNummer, Adressen.Gruppe As AdrGruppe, Adressen.Suchname, Adressen.Name1, Adressen.Name2, " _
         & "  Adressen.PLZ, Adressen.Ort, Adressen.Straße, Adressen.Land, Adressen.Telefon, Adressen.Fax, Adressen.Handy As Mobil " _
@@ -399,9 +399,9 @@ Public Class AdrDrucken
             SqlCmd.Parameters.AddWithValue("@Gruppe", nAdr.Gruppe)
         End If
         ' Bound in both branches; the single-address text does not reference it.
-        SqlCmd.Parameters.AddWithValue("@RechnerId", SqlConnector.GetSqlComputerId)
+        SqlCmd.Parameters.AddWithValue("@RechnerId", AdrConnect.SqlConnector.GetSqlComputerId)
 
-        Dim DTDocs As DataTable = SqlConnector.GetData(SqlCmd)
+        Dim DTDocs As DataTable = AdrConnect.SqlConnector.GetData(SqlCmd)
 
         'Kopf Datensatz
         Dim DsKopf As DataSet = CreateKopfDataSet_TelefonListe("Telefonliste")
@@ -411,7 +411,7 @@ Public Class AdrDrucken
         DsDocs.Tables.Add(DTDocs)
 
         Dim objD As New clsDruckAllgemein( _
-        IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Direktdruck), _
+        IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), _
         App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
 
         objD.AddDocument(New clsAllgemeinerLLDatenProvider(6310, nVorlageNr, DsKopf, DsDocs, "Adressen Telefonliste"), "Adressen Telefonliste")
@@ -453,7 +453,7 @@ Public Class AdrDrucken
         '2. Ein Beispiel DataSet = Vorlage definieren und übergeben:
 
         '2.1 Dokument-KopfDatensatz
-        Dim DtDocs As DataTable = SqlConnector.GetData( _
+        Dim DtDocs As DataTable = AdrConnect.SqlConnector.GetData( _
         "SELECT TOP 1 " _
         & "10889 As AdrNummer, 1 As AdrGruppe, 3 As Untergruppe, 'Kunde' As UntergruppeText, 'Müller' As Suchname, 'Müller, Thomas' As Name1, 'Thomas Müller' As Name2, " _
         & "  '97076' As PLZ, 'Würzburg' As Ort, 'Hauptstraße 12' As Straße, 'D' As Land, '0000 100100' As Telefon, '0000 1001030' As Fax, '0000 20020030' As Mobil, " _
@@ -481,14 +481,14 @@ Public Class AdrDrucken
         DsKopf.Tables.Add(DtDocs)
 
         '2.2 Daten-Daten
-        Dim SqlCmd As SqlCommand = SqlConnector.CreateSqlCommand()
+        Dim SqlCmd As SqlCommand = AdrConnect.SqlConnector.CreateSqlCommand()
         ' Sample contact line. The alias set must match the DruckDatenblatt contact query,
         ' including Kontakte_LetzteZeile.
         SqlCmd.CommandText = " SELECT TOP 1 " _
         & " 4 As [Kontakt.Kontakte_TypID], 'E-Mail' As [Kontakt.Kontakte_Typ], " _
         & "  'Herr Müller' As [Kontakt.Kontakte_Bezeichnung], 'mueller@mail.example' As [Kontakt.Kontakte_Wert], 1 As [Kontakt.Kontakte_LetzteZeile]" _
         & " FROM Adressen "
-        Dim DtData As DataTable = SqlConnector.GetData(SqlCmd)
+        Dim DtData As DataTable = AdrConnect.SqlConnector.GetData(SqlCmd)
         Dim DsData As New DataSet()
         DsData.Tables.Add(DtData)
 
@@ -622,7 +622,7 @@ Public Class AdrDrucken
             Return False
         Else
             Dim objD As New clsDruckAllgemein( _
-            IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Direktdruck), _
+            IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), _
             App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
 
             'Daten Datensatz
@@ -631,7 +631,7 @@ Public Class AdrDrucken
             ' StartDruckschleife and EndeDruckschleife bracket all AddDocument calls of the loop.
             objD.StartDruckschleife()
             ' Created once and reused for every address in the loop.
-            Dim AusstattungenDruckProvider As New KDAusstattungTextDruckProvider(KDAusstattungTextDruckProvider.DruckPapierFormatOption.TwoColumsMax)
+            Dim AusstattungenDruckProvider As New KDAusstattungTextDruckProvider(KDAusstattungTextDruckProvider.DruckPapierFormatOption.Querformat)
             For Each DrAdr As DataRow In DtAdr.Rows
                 If (Not DrAdr Is Nothing) Then
                     Adr = New Adresse
@@ -665,7 +665,7 @@ Public Class AdrDrucken
             Return False
         Else
             Dim objD As New clsDruckAllgemein( _
-            IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Direktdruck), _
+            IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), _
             App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
 
             'Daten Datensatz
@@ -692,11 +692,11 @@ Public Class AdrDrucken
     ''' </summary>
     Private Function GetDatenblattKopfdaten(ByVal nAdr As Adresse, ByVal nDruckSortierung As DruckSortierung, ByVal nAusstattDrucken As Boolean) As DataTable
 
-        Dim SqlCmd As SqlCommand = SqlConnector.CreateSqlCommand()
+        Dim SqlCmd As SqlCommand = AdrConnect.SqlConnector.CreateSqlCommand()
 
         Dim AusstattungText As String = ""
         If (nAusstattDrucken) Then
-            Dim AusstattungenDruckProvider As New KDAusstattungTextDruckProvider(KDAusstattungTextDruckProvider.DruckPapierFormatOption.TwoColumsMax)
+            Dim AusstattungenDruckProvider As New KDAusstattungTextDruckProvider(KDAusstattungTextDruckProvider.DruckPapierFormatOption.Querformat)
             AusstattungText = AusstattungenDruckProvider.GetAusstattungenDruckText(nAdr)
         End If
         ' The TOP 1 subqueries return NULL when no Bonitätsgruppen row or user-defined label
@@ -760,8 +760,8 @@ Public Class AdrDrucken
             SqlCmd.Parameters.AddWithValue("@Nummer", nAdr.Nummer)
             SqlCmd.Parameters.AddWithValue("@Gruppe", nAdr.Gruppe)
         End If
-        SqlCmd.Parameters.AddWithValue("@RechnerId", SqlConnector.GetSqlComputerId)
-        Dim DTDocs As DataTable = SqlConnector.GetData(SqlCmd)
+        SqlCmd.Parameters.AddWithValue("@RechnerId", AdrConnect.SqlConnector.GetSqlComputerId)
+        Dim DTDocs As DataTable = AdrConnect.SqlConnector.GetData(SqlCmd)
 
         Return DTDocs
 
@@ -773,17 +773,17 @@ Public Class AdrDrucken
     ''' </summary>
     Private Function DruckDatenblatt(ByVal objD As clsDruckAllgemein, ByVal nVorschau As Boolean, ByVal nAdr As Adresse, ByVal nDsKopf As DataSet, ByVal nVorlageNr As Integer) As Boolean
 
-        Dim SqlCmd As SqlCommand = SqlConnector.CreateSqlCommand()
+        Dim SqlCmd As SqlCommand = AdrConnect.SqlConnector.CreateSqlCommand()
 
         SqlCmd.CommandText = " SELECT AdrKontakt.Typ As [Kontakt.Kontakte_TypID], dbo.AdrGetKontaktTypBezeichnung(AdrKontakt.Typ) As [Kontakt.Kontakte_Typ], " _
         & "  AdrKontakt.Bezeichnung As [Kontakt.Kontakte_Bezeichnung], AdrKontakt.Telefon As [Kontakt.Kontakte_Wert], 0 As [Kontakt.Kontakte_LetzteZeile]" _
         & " FROM Telefon As AdrKontakt " _
         & " WHERE AdrKontakt.AdrNummer=@Nummer AND AdrKontakt.AdrGruppe=@Gruppe " _
         & " ORDER BY AdrKontakt.ZeilenNr "
-        SqlCmd.Parameters.AddWithValue("@RechnerId", SqlConnector.GetSqlComputerId)
+        SqlCmd.Parameters.AddWithValue("@RechnerId", AdrConnect.SqlConnector.GetSqlComputerId)
         SqlCmd.Parameters.AddWithValue("@Nummer", nAdr.Nummer)
         SqlCmd.Parameters.AddWithValue("@Gruppe", nAdr.Gruppe)
-        Dim DTDocs As DataTable = SqlConnector.GetData(SqlCmd)
+        Dim DTDocs As DataTable = AdrConnect.SqlConnector.GetData(SqlCmd)
         If (Not DTDocs Is Nothing) Then
             ' A closing row with Kontakte_LetzteZeile=1 is appended after the real contacts, which
             ' carry 0, so the template can recognise the last line. An address without contacts
@@ -820,7 +820,7 @@ Public Class AdrDrucken
         Dim DsKopf As DataSet = CreateKopfDataSet_KurzListe("Adressen Kurzliste")
 
         '2.2 Daten-Daten
-        Dim SqlCmd As SqlCommand = SqlConnector.CreateSqlCommand()
+        Dim SqlCmd As SqlCommand = AdrConnect.SqlConnector.CreateSqlCommand()
         ' Sample row with the same aliases as the DruckKurzListe query.
         SqlCmd.CommandText = " SELECT TOP 1 " _
         & " 10889 As AdrNummer, 1 As AdrGruppe, 'Müller' As Suchname, 'Müller, Thomas' As Name1, 'Thomas Müller' As Name2, " _
@@ -849,7 +849,7 @@ Public Class AdrDrucken
         & " 'Müller, Sabine' + char(13) + char(10) + 'Müller, Sabine' + char(13) + char(10) + 'Müller, Sabine' + char(13) + char(10) As [Kontakt.Kontakte_Bezeichnung], " _
         & " '0000 1001050' + char(13) + char(10) + 'Müller, Sabine' + char(13) + char(10) + '0000 3003040' + char(13) + char(10) As [Kontakt.Kontakte_Wert] " _
         & " FROM Adressen "
-        Dim DtData As DataTable = SqlConnector.GetData(SqlCmd)
+        Dim DtData As DataTable = AdrConnect.SqlConnector.GetData(SqlCmd)
         Dim DsData As New DataSet()
         DsData.Tables.Add(DtData)
 
@@ -904,7 +904,7 @@ Public Class AdrDrucken
     ByVal nVorlageNr As Integer, _
     Optional ByVal nDruckSortierung As DruckSortierung = Nothing) As Boolean
 
-        Dim SqlCmd As SqlCommand = SqlConnector.CreateSqlCommand()
+        Dim SqlCmd As SqlCommand = AdrConnect.SqlConnector.CreateSqlCommand()
         SqlCmd.CommandText = " SELECT Adressen.Nummer As AdrNummer, Adressen.Gruppe As AdrGruppe, Adressen.Suchname, Adressen.Name1, Adressen.Name2, " _
         & "  Adressen.PLZ, Adressen.Ort, Adressen.Straße, Adressen.Land, Adressen.Telefon, Adressen.Fax, Adressen.Handy As Mobil, " _
         & " Adressen.Name3, Adressen.eMail, Adressen.Website, Adressen.Anrede, Adressen.zuHänden, Adressen.BankName As [Konto.Bankname], Adressen.BankKontoNummer As [Konto.BankKontoNummer], " _
@@ -964,9 +964,9 @@ Public Class AdrDrucken
             SqlCmd.Parameters.AddWithValue("@Nummer", nAdr.Nummer)
             SqlCmd.Parameters.AddWithValue("@Gruppe", nAdr.Gruppe)
         End If
-        SqlCmd.Parameters.AddWithValue("@RechnerId", SqlConnector.GetSqlComputerId)
+        SqlCmd.Parameters.AddWithValue("@RechnerId", AdrConnect.SqlConnector.GetSqlComputerId)
 
-        Dim DTDocs As DataTable = SqlConnector.GetData(SqlCmd)
+        Dim DTDocs As DataTable = AdrConnect.SqlConnector.GetData(SqlCmd)
 
         'Kopf Datensatz
         Dim DsKopf As DataSet = CreateKopfDataSet_TelefonListe("Adressen Kurzliste")
@@ -976,7 +976,7 @@ Public Class AdrDrucken
         DsDocs.Tables.Add(DTDocs)
 
         Dim objD As New clsDruckAllgemein( _
-        IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Direktdruck), _
+        IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), _
         App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
 
         objD.AddDocument(New clsAllgemeinerLLDatenProvider(6330, nVorlageNr, DsKopf, DsDocs, "Adressen Kurzliste"), "Adressen Kurzliste")
@@ -1012,7 +1012,7 @@ Public Class AdrDrucken
         Dim DsKopf As DataSet = CreateKopfDataSet_NotizListe(Adr, False)
 
         '2.1 Daten-Daten
-        Dim SqlCmd As SqlCommand = SqlConnector.CreateSqlCommand()
+        Dim SqlCmd As SqlCommand = AdrConnect.SqlConnector.CreateSqlCommand()
         ' Sample row with the same aliases as the note list queries.
         SqlCmd.CommandText = "SELECT TOP 1 " _
         & "1 As LogID, 1 As AdrGruppe, 10889 As AdrNummer, " _
@@ -1028,7 +1028,7 @@ Public Class AdrDrucken
         & "'0000 1001030' As Fax, " _
         & "'0000 20020030' As Mobil " _
         & "FROM Adressen"
-        Dim DtData As DataTable = SqlConnector.GetData(SqlCmd)
+        Dim DtData As DataTable = AdrConnect.SqlConnector.GetData(SqlCmd)
         Dim DsData As New DataSet()
         DsData.Tables.Add(DtData)
 
@@ -1125,7 +1125,7 @@ Public Class AdrDrucken
         & " WHERE AdrGruppe=@Gruppe AND AdrNummer=@Nummer " _
         & " AND (AdressenLogbuch.Wiedervorlage=@WiedervorlageEntweder OR AdressenLogbuch.Wiedervorlage=1)" _
         & LogIdFilter & " ORDER BY AdressenLogbuch.LogID "
-        Dim SqlCmd As SqlCommand = SqlConnector.CreateSqlCommand()
+        Dim SqlCmd As SqlCommand = AdrConnect.SqlConnector.CreateSqlCommand()
         SqlCmd.CommandText = Sql
         SqlCmd.Parameters.AddWithValue("@Gruppe", nAdr.Gruppe)
         SqlCmd.Parameters.AddWithValue("@Nummer", nAdr.Nummer)
@@ -1134,7 +1134,7 @@ Public Class AdrDrucken
         ' only follow-up notes remain.
         SqlCmd.Parameters.AddWithValue("@WiedervorlageEntweder", IIf(nWiedervorlage, 1, 0))
 
-        Dim DTDocs As DataTable = SqlConnector.GetData(SqlCmd)
+        Dim DTDocs As DataTable = AdrConnect.SqlConnector.GetData(SqlCmd)
 
         If (Not IsNothing(nAdr)) Then
             nAdr.Nachlesen()
@@ -1148,7 +1148,7 @@ Public Class AdrDrucken
         DsDocs.Tables.Add(DTDocs)
 
         Dim objD As New clsDruckAllgemein( _
-        IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Direktdruck), _
+        IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), _
         App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
 
         objD.AddDocument(New clsAllgemeinerLLDatenProvider(6340, nVorlageNr, DsKopf, DsDocs, "Adressen Notizliste"), "Adressen Notizliste")
@@ -1168,7 +1168,7 @@ Public Class AdrDrucken
 
         ' Batch note list: the filters below are appended one by one, and their parameters are
         ' bound only when used.
-        Dim SqlCmd As SqlCommand = SqlConnector.CreateSqlCommand()
+        Dim SqlCmd As SqlCommand = AdrConnect.SqlConnector.CreateSqlCommand()
         SqlCmd.CommandText = "SELECT AdressenLogbuch.LogID, AdressenLogbuch.AdrGruppe, AdressenLogbuch.AdrNummer, " _
         & "  Convert(varchar(10), AdressenLogbuch.Datum, 104) As Datum, AdressenLogbuch.Bearbeiter, AdressenLogbuch.Bemerkung, CONVERT(smallint, AdressenLogbuch.Wiedervorlage) As Wiedervorlage, " _
         & " Convert(varchar(10), AdressenLogbuch.WiedervorlageDatum, 104) + ' ' + Convert(varchar(5), AdressenLogbuch.WiedervorlageDatum, 108) As " _
@@ -1212,12 +1212,12 @@ Public Class AdrDrucken
         SqlCmd.CommandText = SqlCmd.CommandText & " AND (AdressenLogbuch.Wiedervorlage=@WiedervorlageEntweder OR AdressenLogbuch.Wiedervorlage=1) " _
         & " ORDER BY AdressenLogbuch.WiedervorlageDatum DESC, AdressenLogbuch.Datum DESC "
         ' Bound even when StapelAuswahl is off; the query then does not reference it.
-        SqlCmd.Parameters.AddWithValue("@RechnerID", SqlConnector.GetSqlComputerId)
+        SqlCmd.Parameters.AddWithValue("@RechnerID", AdrConnect.SqlConnector.GetSqlComputerId)
         ' Same rule as the single-address list: a value of 0 lists all notes, and 1 lists only
         ' those marked for follow-up.
         SqlCmd.Parameters.AddWithValue("@WiedervorlageEntweder", IIf(nFilter.Wiedervorlage, 1, 0))
 
-        Dim DTDocs As DataTable = SqlConnector.GetData(SqlCmd)
+        Dim DTDocs As DataTable = AdrConnect.SqlConnector.GetData(SqlCmd)
 
         'Kopf Datensatz
         Dim DsKopf As DataSet = CreateKopfDataSet_NotizListe(Nothing, nFilter.Wiedervorlage)
@@ -1227,7 +1227,7 @@ Public Class AdrDrucken
         DsDocs.Tables.Add(DTDocs)
 
         Dim objD As New clsDruckAllgemein( _
-        IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Direktdruck), _
+        IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), _
         App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
 
         objD.AddDocument(New clsAllgemeinerLLDatenProvider(6340, nVorlageNr, DsKopf, DsDocs, "Adressen NotizListe"), "Adressen NotizListe")
@@ -1302,7 +1302,7 @@ Public Class AdrDrucken
         '2. Ein Beispiel DataSet = Vorlage definieren und übergeben:
 
         '2.1 Dokument-KopfDatensatz
-        Dim SqlCmd As SqlCommand = SqlConnector.CreateSqlCommand()
+        Dim SqlCmd As SqlCommand = AdrConnect.SqlConnector.CreateSqlCommand()
         ' Sample header with the same aliases as the Drucken_Notizblatt header query.
         SqlCmd.CommandText = " SELECT TOP 1 " _
         & "10889 As AdrNummer, 1 As AdrGruppe, 3 As Untergruppe, 'Kunde' As UntergruppeText, 'Müller' As Suchname, 'Müller, Thomas' As Name1, 'Thomas Müller' As Name2, " _
@@ -1330,14 +1330,14 @@ Public Class AdrDrucken
         & " '05.10.2011' As [Notiz.Datum], 'Bearbeiter1' As [Notiz.Bearbeiter], 'Kunden anrufen wegen Angebot.' As [Notiz.Bemerkung], 1 As [Notiz.Wiedervorlage], " _
         & " '07.10.2011' As [Notiz.WiedervorlageDatum], 'Bearbeiter2' As [Notiz.Erfasser] " _
         & " FROM Adressen "
-        Dim DtDocs As DataTable = SqlConnector.GetData(SqlCmd)
+        Dim DtDocs As DataTable = AdrConnect.SqlConnector.GetData(SqlCmd)
         Dim DsKopf As New DataSet()
         DsKopf.Tables.Add(DtDocs)
 
         '2.2 Daten-Daten
         SqlCmd.CommandText = " SELECT TOP 1 " _
         & " 'Kunden anrufen wegen Angebot.' As BemerkungsText FROM Adressen"
-        Dim DtData As DataTable = SqlConnector.GetData(SqlCmd)
+        Dim DtData As DataTable = AdrConnect.SqlConnector.GetData(SqlCmd)
         Dim DsData As New DataSet()
         DsData.Tables.Add(DtData)
 
@@ -1361,7 +1361,7 @@ Public Class AdrDrucken
     ByVal nVorlageNr As Integer, _
     ByVal nLogId As Integer) As Boolean
 
-        Dim SqlCmd As SqlCommand = SqlConnector.CreateSqlCommand()
+        Dim SqlCmd As SqlCommand = AdrConnect.SqlConnector.CreateSqlCommand()
         ' At most one row. A LogId that does not belong to this address gives an empty header
         ' table.
         SqlCmd.CommandText = " SELECT TOP 1" _
@@ -1414,7 +1414,7 @@ Public Class AdrDrucken
         SqlCmd.Parameters.AddWithValue("@Nummer", nAdr.Nummer)
         SqlCmd.Parameters.AddWithValue("@LogID", nLogId)
 
-        Dim DTDocs As DataTable = SqlConnector.GetData(SqlCmd)
+        Dim DTDocs As DataTable = AdrConnect.SqlConnector.GetData(SqlCmd)
 
         'Kopf Datensatz
         Dim DsKopf As New DataSet()
@@ -1424,12 +1424,12 @@ Public Class AdrDrucken
 
         'Daten Datensatz (die Notiz)
         SqlCmd.CommandText = " SELECT TOP 1" & " AdressenLogbuch.Bemerkung As BemerkungsText FROM AdressenLogbuch WHERE AdressenLogbuch.LogID=@LogID"
-        Dim DtData As DataTable = SqlConnector.GetData(SqlCmd)
+        Dim DtData As DataTable = AdrConnect.SqlConnector.GetData(SqlCmd)
         Dim DsDocs As New DataSet()
         DsDocs.Tables.Add(DtData)
 
         Dim objD As New clsDruckAllgemein( _
-        IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Direktdruck), _
+        IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), _
         App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
 
         objD.AddDocument(New clsAllgemeinerLLDatenProvider(6350, nVorlageNr, DsKopf, DsDocs, "Adressen Notizblatt"), "Adressen Notizblatt")
@@ -1454,7 +1454,7 @@ Public Class AdrDrucken
         Dim DsKopf As DataSet = CreateKopfDataSet_UmsatzKurzListe("Umsatzkurzliste")
 
         '2.2 Daten-Daten
-        Dim SqlCmd As SqlCommand = SqlConnector.CreateSqlCommand()
+        Dim SqlCmd As SqlCommand = AdrConnect.SqlConnector.CreateSqlCommand()
         ' Sample row with the same aliases as Drucken_UmsatzKurzListeStapel, including the two sum
         ' columns.
         SqlCmd.CommandText = "SELECT TOP 1 " _
@@ -1462,7 +1462,7 @@ Public Class AdrDrucken
         & " '97076' As PLZ, 'Würzburg' As Ort, 'Hauptstraße 12' As Straße, 'D' As Land, '0000 100100' As Telefon, '0000 1001030' As Fax, " _
         & " '0000 20020030' As Mobil, 20981 As SumUmsatzNetto, 24967 As SumUmsatzBrutto" _
         & " FROM Adressen "
-        Dim DtData As DataTable = SqlConnector.GetData(SqlCmd)
+        Dim DtData As DataTable = AdrConnect.SqlConnector.GetData(SqlCmd)
         Dim DsData As New DataSet()
         DsData.Tables.Add(DtData)
 
@@ -1502,7 +1502,7 @@ Public Class AdrDrucken
     ByVal nVorlageNr As Integer, _
     ByVal nDruckSortierung As DruckSortierung) As Boolean
 
-        Dim SqlCmd As SqlCommand = SqlConnector.CreateSqlCommand()
+        Dim SqlCmd As SqlCommand = AdrConnect.SqlConnector.CreateSqlCommand()
         SqlCmd.CommandText = " SELECT Adressen.Nummer As AdrNummer, Adressen.Gruppe As AdrGruppe, Adressen.Suchname, Adressen.Name1, Adressen.Name2, " _
         & "  Adressen.PLZ, Adressen.Ort, Adressen.Straße, Adressen.Land, Adressen.Telefon, Adressen.Fax, Adressen.Handy As Mobil, " _
         & " AdrAuswahlStapel.SumUmsatzNetto, AdrAuswahlStapel.SumUmsatzBrutto " _
@@ -1517,9 +1517,9 @@ Public Class AdrDrucken
                 SqlCmd.CommandText = SqlCmd.CommandText & ", AdrAuswahlStapel.[" & Replace(nDruckSortierung.SortFeldName2, "]", "]]") & "] " & nDruckSortierung.SortRichtung2.ToString
             End If
         End If
-        SqlCmd.Parameters.AddWithValue("@RechnerId", SqlConnector.GetSqlComputerId)
+        SqlCmd.Parameters.AddWithValue("@RechnerId", AdrConnect.SqlConnector.GetSqlComputerId)
 
-        Dim DTDocs As DataTable = SqlConnector.GetData(SqlCmd)
+        Dim DTDocs As DataTable = AdrConnect.SqlConnector.GetData(SqlCmd)
 
         'Kopf Datensatz
         Dim DsKopf As DataSet = CreateKopfDataSet_UmsatzKurzListe("Umsatzkurzliste")
@@ -1529,7 +1529,7 @@ Public Class AdrDrucken
         DsDocs.Tables.Add(DTDocs)
 
         Dim objD As New clsDruckAllgemein( _
-        IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Direktdruck), _
+        IIf(nVorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), _
         App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
 
         ' The literal 6360 must match the number used in CreateFormulartyp_UmsatzKurzListe.

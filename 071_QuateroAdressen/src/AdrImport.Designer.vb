@@ -226,7 +226,7 @@ Partial Class AdrImport
         Me.grdImport.EvrovanDGVColsNotInvisible = New String(-1) {}
         Me.grdImport.EvrovanDGVEditColumns = Nothing
         Me.grdImport.EvrovanDGVRegistryKey = "AdrImport_grdImport"
-        Me.grdImport.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.RegistrySaveLoad
+        Me.grdImport.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdImport.EvrovanDGVShowColumnsMenue = False
         Me.grdImport.TabIndex = 0
         '
@@ -253,7 +253,7 @@ Partial Class AdrImport
         Me.btnSpeichern.Location = New System.Drawing.Point(284, 8)
         Me.btnSpeichern.Name = "btnSpeichern"
         Me.btnSpeichern.Size = New System.Drawing.Size(109, 24)
-        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnSpeichern.EvrovanClickOnEnter = False
         Me.btnSpeichern.EvrovanImageKey = "Speichern"
         Me.btnSpeichern.TabIndex = 5
@@ -267,7 +267,7 @@ Partial Class AdrImport
         Me.btnLöschen.Location = New System.Drawing.Point(252, 8)
         Me.btnLöschen.Name = "btnLöschen"
         Me.btnLöschen.Size = New System.Drawing.Size(26, 24)
-        Me.btnLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnLöschen.EvrovanClickOnEnter = False
         Me.btnLöschen.EvrovanImageKey = "Minus"
         Me.btnLöschen.TabIndex = 4
@@ -280,7 +280,7 @@ Partial Class AdrImport
         Me.btnNeu.Location = New System.Drawing.Point(221, 8)
         Me.btnNeu.Name = "btnNeu"
         Me.btnNeu.Size = New System.Drawing.Size(26, 24)
-        Me.btnNeu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnNeu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnNeu.EvrovanClickOnEnter = False
         Me.btnNeu.EvrovanImageKey = "Plus"
         Me.btnNeu.TabIndex = 3
@@ -431,7 +431,7 @@ Partial Class AdrImport
         Me.grdProfilStellen.EvrovanDGVColsNotInvisible = Nothing
         Me.grdProfilStellen.EvrovanDGVEditColumns = Nothing
         Me.grdProfilStellen.EvrovanDGVRegistryKey = ""
-        Me.grdProfilStellen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.RegistrySaveLoad
+        Me.grdProfilStellen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdProfilStellen.TabIndex = 118
         Me.grdProfilStellen.Tag = "SpaltenstellenFest"
         Me.grdProfilStellen.Visible = False
@@ -441,7 +441,7 @@ Partial Class AdrImport
         Me.btnSpalteneinstellAnzeigen.Location = New System.Drawing.Point(181, 150)
         Me.btnSpalteneinstellAnzeigen.Name = "btnSpalteneinstellAnzeigen"
         Me.btnSpalteneinstellAnzeigen.Size = New System.Drawing.Size(107, 23)
-        Me.btnSpalteneinstellAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnSpalteneinstellAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnSpalteneinstellAnzeigen.EvrovanClickOnEnter = False
         Me.btnSpalteneinstellAnzeigen.EvrovanImageKey = Nothing
         Me.btnSpalteneinstellAnzeigen.TabIndex = 136
@@ -496,7 +496,7 @@ Partial Class AdrImport
         Me.btnPlatzhalterExterneBemerkung.Location = New System.Drawing.Point(703, 203)
         Me.btnPlatzhalterExterneBemerkung.Name = "btnPlatzhalterExterneBemerkung"
         Me.btnPlatzhalterExterneBemerkung.Size = New System.Drawing.Size(26, 24)
-        Me.btnPlatzhalterExterneBemerkung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnPlatzhalterExterneBemerkung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterExterneBemerkung.EvrovanClickOnEnter = False
         Me.btnPlatzhalterExterneBemerkung.EvrovanImageKey = "Plus"
         Me.btnPlatzhalterExterneBemerkung.TabIndex = 135
@@ -510,7 +510,7 @@ Partial Class AdrImport
         Me.btnPlatzhalterInterneBemerkung.Location = New System.Drawing.Point(703, 177)
         Me.btnPlatzhalterInterneBemerkung.Name = "btnPlatzhalterInterneBemerkung"
         Me.btnPlatzhalterInterneBemerkung.Size = New System.Drawing.Size(26, 24)
-        Me.btnPlatzhalterInterneBemerkung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnPlatzhalterInterneBemerkung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterInterneBemerkung.EvrovanClickOnEnter = False
         Me.btnPlatzhalterInterneBemerkung.EvrovanImageKey = "Plus"
         Me.btnPlatzhalterInterneBemerkung.TabIndex = 134
@@ -524,7 +524,7 @@ Partial Class AdrImport
         Me.btnPlatzhalterWebsite.Location = New System.Drawing.Point(703, 151)
         Me.btnPlatzhalterWebsite.Name = "btnPlatzhalterWebsite"
         Me.btnPlatzhalterWebsite.Size = New System.Drawing.Size(26, 24)
-        Me.btnPlatzhalterWebsite.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnPlatzhalterWebsite.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterWebsite.EvrovanClickOnEnter = False
         Me.btnPlatzhalterWebsite.EvrovanImageKey = "Plus"
         Me.btnPlatzhalterWebsite.TabIndex = 133
@@ -538,7 +538,7 @@ Partial Class AdrImport
         Me.btnPlatzhalterEMail.Location = New System.Drawing.Point(703, 125)
         Me.btnPlatzhalterEMail.Name = "btnPlatzhalterEMail"
         Me.btnPlatzhalterEMail.Size = New System.Drawing.Size(26, 24)
-        Me.btnPlatzhalterEMail.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnPlatzhalterEMail.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterEMail.EvrovanClickOnEnter = False
         Me.btnPlatzhalterEMail.EvrovanImageKey = "Plus"
         Me.btnPlatzhalterEMail.TabIndex = 132
@@ -552,7 +552,7 @@ Partial Class AdrImport
         Me.btnPlatzhalterMobil.Location = New System.Drawing.Point(703, 99)
         Me.btnPlatzhalterMobil.Name = "btnPlatzhalterMobil"
         Me.btnPlatzhalterMobil.Size = New System.Drawing.Size(26, 24)
-        Me.btnPlatzhalterMobil.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnPlatzhalterMobil.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterMobil.EvrovanClickOnEnter = False
         Me.btnPlatzhalterMobil.EvrovanImageKey = "Plus"
         Me.btnPlatzhalterMobil.TabIndex = 131
@@ -566,7 +566,7 @@ Partial Class AdrImport
         Me.btnPlatzhalterFax.Location = New System.Drawing.Point(703, 73)
         Me.btnPlatzhalterFax.Name = "btnPlatzhalterFax"
         Me.btnPlatzhalterFax.Size = New System.Drawing.Size(26, 24)
-        Me.btnPlatzhalterFax.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnPlatzhalterFax.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterFax.EvrovanClickOnEnter = False
         Me.btnPlatzhalterFax.EvrovanImageKey = "Plus"
         Me.btnPlatzhalterFax.TabIndex = 130
@@ -580,7 +580,7 @@ Partial Class AdrImport
         Me.btnPlatzhalterTelefon.Location = New System.Drawing.Point(703, 47)
         Me.btnPlatzhalterTelefon.Name = "btnPlatzhalterTelefon"
         Me.btnPlatzhalterTelefon.Size = New System.Drawing.Size(26, 24)
-        Me.btnPlatzhalterTelefon.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnPlatzhalterTelefon.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterTelefon.EvrovanClickOnEnter = False
         Me.btnPlatzhalterTelefon.EvrovanImageKey = "Plus"
         Me.btnPlatzhalterTelefon.TabIndex = 129
@@ -594,7 +594,7 @@ Partial Class AdrImport
         Me.btnPlatzhalterOrt.Location = New System.Drawing.Point(703, 21)
         Me.btnPlatzhalterOrt.Name = "btnPlatzhalterOrt"
         Me.btnPlatzhalterOrt.Size = New System.Drawing.Size(26, 24)
-        Me.btnPlatzhalterOrt.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnPlatzhalterOrt.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterOrt.EvrovanClickOnEnter = False
         Me.btnPlatzhalterOrt.EvrovanImageKey = "Plus"
         Me.btnPlatzhalterOrt.TabIndex = 128
@@ -608,7 +608,7 @@ Partial Class AdrImport
         Me.btnPlatzhalterPLZ.Location = New System.Drawing.Point(482, 229)
         Me.btnPlatzhalterPLZ.Name = "btnPlatzhalterPLZ"
         Me.btnPlatzhalterPLZ.Size = New System.Drawing.Size(26, 24)
-        Me.btnPlatzhalterPLZ.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnPlatzhalterPLZ.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterPLZ.EvrovanClickOnEnter = False
         Me.btnPlatzhalterPLZ.EvrovanImageKey = "Plus"
         Me.btnPlatzhalterPLZ.TabIndex = 127
@@ -622,7 +622,7 @@ Partial Class AdrImport
         Me.btnPlatzhalterLand.Location = New System.Drawing.Point(482, 203)
         Me.btnPlatzhalterLand.Name = "btnPlatzhalterLand"
         Me.btnPlatzhalterLand.Size = New System.Drawing.Size(26, 24)
-        Me.btnPlatzhalterLand.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnPlatzhalterLand.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterLand.EvrovanClickOnEnter = False
         Me.btnPlatzhalterLand.EvrovanImageKey = "Plus"
         Me.btnPlatzhalterLand.TabIndex = 126
@@ -636,7 +636,7 @@ Partial Class AdrImport
         Me.btnPlatzhalterStraße.Location = New System.Drawing.Point(482, 177)
         Me.btnPlatzhalterStraße.Name = "btnPlatzhalterStraße"
         Me.btnPlatzhalterStraße.Size = New System.Drawing.Size(26, 24)
-        Me.btnPlatzhalterStraße.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnPlatzhalterStraße.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterStraße.EvrovanClickOnEnter = False
         Me.btnPlatzhalterStraße.EvrovanImageKey = "Plus"
         Me.btnPlatzhalterStraße.TabIndex = 125
@@ -650,7 +650,7 @@ Partial Class AdrImport
         Me.btnPlatzhalterName3.Location = New System.Drawing.Point(482, 151)
         Me.btnPlatzhalterName3.Name = "btnPlatzhalterName3"
         Me.btnPlatzhalterName3.Size = New System.Drawing.Size(26, 24)
-        Me.btnPlatzhalterName3.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnPlatzhalterName3.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterName3.EvrovanClickOnEnter = False
         Me.btnPlatzhalterName3.EvrovanImageKey = "Plus"
         Me.btnPlatzhalterName3.TabIndex = 124
@@ -664,7 +664,7 @@ Partial Class AdrImport
         Me.btnPlatzhalterName2.Location = New System.Drawing.Point(482, 125)
         Me.btnPlatzhalterName2.Name = "btnPlatzhalterName2"
         Me.btnPlatzhalterName2.Size = New System.Drawing.Size(26, 24)
-        Me.btnPlatzhalterName2.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnPlatzhalterName2.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterName2.EvrovanClickOnEnter = False
         Me.btnPlatzhalterName2.EvrovanImageKey = "Plus"
         Me.btnPlatzhalterName2.TabIndex = 123
@@ -678,7 +678,7 @@ Partial Class AdrImport
         Me.btnPlatzhalterName1.Location = New System.Drawing.Point(482, 99)
         Me.btnPlatzhalterName1.Name = "btnPlatzhalterName1"
         Me.btnPlatzhalterName1.Size = New System.Drawing.Size(26, 24)
-        Me.btnPlatzhalterName1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnPlatzhalterName1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterName1.EvrovanClickOnEnter = False
         Me.btnPlatzhalterName1.EvrovanImageKey = "Plus"
         Me.btnPlatzhalterName1.TabIndex = 122
@@ -692,7 +692,7 @@ Partial Class AdrImport
         Me.btnPlatzhalterAnrede.Location = New System.Drawing.Point(482, 73)
         Me.btnPlatzhalterAnrede.Name = "btnPlatzhalterAnrede"
         Me.btnPlatzhalterAnrede.Size = New System.Drawing.Size(26, 24)
-        Me.btnPlatzhalterAnrede.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnPlatzhalterAnrede.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterAnrede.EvrovanClickOnEnter = False
         Me.btnPlatzhalterAnrede.EvrovanImageKey = "Plus"
         Me.btnPlatzhalterAnrede.TabIndex = 121
@@ -706,7 +706,7 @@ Partial Class AdrImport
         Me.btnPlatzhalterSuchname.Location = New System.Drawing.Point(482, 47)
         Me.btnPlatzhalterSuchname.Name = "btnPlatzhalterSuchname"
         Me.btnPlatzhalterSuchname.Size = New System.Drawing.Size(26, 24)
-        Me.btnPlatzhalterSuchname.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnPlatzhalterSuchname.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterSuchname.EvrovanClickOnEnter = False
         Me.btnPlatzhalterSuchname.EvrovanImageKey = "Plus"
         Me.btnPlatzhalterSuchname.TabIndex = 120
@@ -720,7 +720,7 @@ Partial Class AdrImport
         Me.btnPlatzhalterNummer.Location = New System.Drawing.Point(482, 21)
         Me.btnPlatzhalterNummer.Name = "btnPlatzhalterNummer"
         Me.btnPlatzhalterNummer.Size = New System.Drawing.Size(26, 24)
-        Me.btnPlatzhalterNummer.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnPlatzhalterNummer.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterNummer.EvrovanClickOnEnter = False
         Me.btnPlatzhalterNummer.EvrovanImageKey = "Plus"
         Me.btnPlatzhalterNummer.TabIndex = 119
@@ -737,7 +737,7 @@ Partial Class AdrImport
         Me.txtFeldExterneBemerkung.EvrovanDataBoundProzentBox = False
         Me.txtFeldExterneBemerkung.EvrovanFormatEnabled = False
         Me.txtFeldExterneBemerkung.EvrovanFormatString = "#,##0.00"
-        Me.txtFeldExterneBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.txtFeldExterneBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFeldExterneBemerkung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFeldExterneBemerkung.EvrovanOnFocusTextSelected = False
         Me.txtFeldExterneBemerkung.EvrovanProzentAusgabeAktivieren = False
@@ -763,7 +763,7 @@ Partial Class AdrImport
         Me.txtFeldInterneBemerkung.EvrovanDataBoundProzentBox = False
         Me.txtFeldInterneBemerkung.EvrovanFormatEnabled = False
         Me.txtFeldInterneBemerkung.EvrovanFormatString = "#,##0.00"
-        Me.txtFeldInterneBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.txtFeldInterneBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFeldInterneBemerkung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFeldInterneBemerkung.EvrovanOnFocusTextSelected = False
         Me.txtFeldInterneBemerkung.EvrovanProzentAusgabeAktivieren = False
@@ -789,7 +789,7 @@ Partial Class AdrImport
         Me.txtFeldWebsite.EvrovanDataBoundProzentBox = False
         Me.txtFeldWebsite.EvrovanFormatEnabled = False
         Me.txtFeldWebsite.EvrovanFormatString = "#,##0.00"
-        Me.txtFeldWebsite.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.txtFeldWebsite.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFeldWebsite.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFeldWebsite.EvrovanOnFocusTextSelected = False
         Me.txtFeldWebsite.EvrovanProzentAusgabeAktivieren = False
@@ -815,7 +815,7 @@ Partial Class AdrImport
         Me.txtFeldEMail.EvrovanDataBoundProzentBox = False
         Me.txtFeldEMail.EvrovanFormatEnabled = False
         Me.txtFeldEMail.EvrovanFormatString = "#,##0.00"
-        Me.txtFeldEMail.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.txtFeldEMail.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFeldEMail.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFeldEMail.EvrovanOnFocusTextSelected = False
         Me.txtFeldEMail.EvrovanProzentAusgabeAktivieren = False
@@ -841,7 +841,7 @@ Partial Class AdrImport
         Me.txtFeldMobil.EvrovanDataBoundProzentBox = False
         Me.txtFeldMobil.EvrovanFormatEnabled = False
         Me.txtFeldMobil.EvrovanFormatString = "#,##0.00"
-        Me.txtFeldMobil.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.txtFeldMobil.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFeldMobil.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFeldMobil.EvrovanOnFocusTextSelected = False
         Me.txtFeldMobil.EvrovanProzentAusgabeAktivieren = False
@@ -867,7 +867,7 @@ Partial Class AdrImport
         Me.txtFeldFax.EvrovanDataBoundProzentBox = False
         Me.txtFeldFax.EvrovanFormatEnabled = False
         Me.txtFeldFax.EvrovanFormatString = "#,##0.00"
-        Me.txtFeldFax.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.txtFeldFax.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFeldFax.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFeldFax.EvrovanOnFocusTextSelected = False
         Me.txtFeldFax.EvrovanProzentAusgabeAktivieren = False
@@ -893,7 +893,7 @@ Partial Class AdrImport
         Me.txtFeldTelefon.EvrovanDataBoundProzentBox = False
         Me.txtFeldTelefon.EvrovanFormatEnabled = False
         Me.txtFeldTelefon.EvrovanFormatString = "#,##0.00"
-        Me.txtFeldTelefon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.txtFeldTelefon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFeldTelefon.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFeldTelefon.EvrovanOnFocusTextSelected = False
         Me.txtFeldTelefon.EvrovanProzentAusgabeAktivieren = False
@@ -919,7 +919,7 @@ Partial Class AdrImport
         Me.txtFeldOrt.EvrovanDataBoundProzentBox = False
         Me.txtFeldOrt.EvrovanFormatEnabled = False
         Me.txtFeldOrt.EvrovanFormatString = "#,##0.00"
-        Me.txtFeldOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.txtFeldOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFeldOrt.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFeldOrt.EvrovanOnFocusTextSelected = False
         Me.txtFeldOrt.EvrovanProzentAusgabeAktivieren = False
@@ -945,7 +945,7 @@ Partial Class AdrImport
         Me.txtFeldPLZ.EvrovanDataBoundProzentBox = False
         Me.txtFeldPLZ.EvrovanFormatEnabled = False
         Me.txtFeldPLZ.EvrovanFormatString = "#,##0.00"
-        Me.txtFeldPLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.txtFeldPLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFeldPLZ.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFeldPLZ.EvrovanOnFocusTextSelected = False
         Me.txtFeldPLZ.EvrovanProzentAusgabeAktivieren = False
@@ -971,7 +971,7 @@ Partial Class AdrImport
         Me.txtFeldLand.EvrovanDataBoundProzentBox = False
         Me.txtFeldLand.EvrovanFormatEnabled = False
         Me.txtFeldLand.EvrovanFormatString = "#,##0.00"
-        Me.txtFeldLand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.txtFeldLand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFeldLand.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFeldLand.EvrovanOnFocusTextSelected = False
         Me.txtFeldLand.EvrovanProzentAusgabeAktivieren = False
@@ -997,7 +997,7 @@ Partial Class AdrImport
         Me.txtFeldStraße.EvrovanDataBoundProzentBox = False
         Me.txtFeldStraße.EvrovanFormatEnabled = False
         Me.txtFeldStraße.EvrovanFormatString = "#,##0.00"
-        Me.txtFeldStraße.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.txtFeldStraße.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFeldStraße.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFeldStraße.EvrovanOnFocusTextSelected = False
         Me.txtFeldStraße.EvrovanProzentAusgabeAktivieren = False
@@ -1023,7 +1023,7 @@ Partial Class AdrImport
         Me.txtFeldName3.EvrovanDataBoundProzentBox = False
         Me.txtFeldName3.EvrovanFormatEnabled = False
         Me.txtFeldName3.EvrovanFormatString = "#,##0.00"
-        Me.txtFeldName3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.txtFeldName3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFeldName3.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFeldName3.EvrovanOnFocusTextSelected = False
         Me.txtFeldName3.EvrovanProzentAusgabeAktivieren = False
@@ -1049,7 +1049,7 @@ Partial Class AdrImport
         Me.txtFeldName2.EvrovanDataBoundProzentBox = False
         Me.txtFeldName2.EvrovanFormatEnabled = False
         Me.txtFeldName2.EvrovanFormatString = "#,##0.00"
-        Me.txtFeldName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.txtFeldName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFeldName2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFeldName2.EvrovanOnFocusTextSelected = False
         Me.txtFeldName2.EvrovanProzentAusgabeAktivieren = False
@@ -1075,7 +1075,7 @@ Partial Class AdrImport
         Me.txtFeldName1.EvrovanDataBoundProzentBox = False
         Me.txtFeldName1.EvrovanFormatEnabled = False
         Me.txtFeldName1.EvrovanFormatString = "#,##0.00"
-        Me.txtFeldName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.txtFeldName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFeldName1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFeldName1.EvrovanOnFocusTextSelected = False
         Me.txtFeldName1.EvrovanProzentAusgabeAktivieren = False
@@ -1101,7 +1101,7 @@ Partial Class AdrImport
         Me.txtFeldAnrede.EvrovanDataBoundProzentBox = False
         Me.txtFeldAnrede.EvrovanFormatEnabled = False
         Me.txtFeldAnrede.EvrovanFormatString = "#,##0.00"
-        Me.txtFeldAnrede.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.txtFeldAnrede.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFeldAnrede.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFeldAnrede.EvrovanOnFocusTextSelected = False
         Me.txtFeldAnrede.EvrovanProzentAusgabeAktivieren = False
@@ -1127,7 +1127,7 @@ Partial Class AdrImport
         Me.txtFeldSuchname.EvrovanDataBoundProzentBox = False
         Me.txtFeldSuchname.EvrovanFormatEnabled = False
         Me.txtFeldSuchname.EvrovanFormatString = "#,##0.00"
-        Me.txtFeldSuchname.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.txtFeldSuchname.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFeldSuchname.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFeldSuchname.EvrovanOnFocusTextSelected = False
         Me.txtFeldSuchname.EvrovanProzentAusgabeAktivieren = False
@@ -1153,7 +1153,7 @@ Partial Class AdrImport
         Me.txtFeldNummer.EvrovanDataBoundProzentBox = False
         Me.txtFeldNummer.EvrovanFormatEnabled = False
         Me.txtFeldNummer.EvrovanFormatString = "#,##0.00"
-        Me.txtFeldNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.txtFeldNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFeldNummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFeldNummer.EvrovanOnFocusTextSelected = False
         Me.txtFeldNummer.EvrovanProzentAusgabeAktivieren = False
@@ -1207,7 +1207,7 @@ Partial Class AdrImport
         Me.btnDateiVorschau.Location = New System.Drawing.Point(611, 276)
         Me.btnDateiVorschau.Name = "btnDateiVorschau"
         Me.btnDateiVorschau.Size = New System.Drawing.Size(110, 24)
-        Me.btnDateiVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnDateiVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnDateiVorschau.EvrovanClickOnEnter = False
         Me.btnDateiVorschau.EvrovanImageKey = "Speichern"
         Me.btnDateiVorschau.TabIndex = 43
@@ -1248,7 +1248,7 @@ Partial Class AdrImport
         Me.grdVorschau.EvrovanDGVColsNotInvisible = Nothing
         Me.grdVorschau.EvrovanDGVEditColumns = Nothing
         Me.grdVorschau.EvrovanDGVRegistryKey = ""
-        Me.grdVorschau.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.RegistrySaveLoad
+        Me.grdVorschau.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdVorschau.EvrovanDGVStyle = True
         Me.grdVorschau.TabIndex = 38
         '
@@ -1298,7 +1298,7 @@ Partial Class AdrImport
         Me.txtProfilname.EvrovanDataBoundProzentBox = False
         Me.txtProfilname.EvrovanFormatEnabled = False
         Me.txtProfilname.EvrovanFormatString = "#,##0.00"
-        Me.txtProfilname.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahl
+        Me.txtProfilname.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtProfilname.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtProfilname.EvrovanOnFocusTextSelected = False
         Me.txtProfilname.EvrovanProzentAusgabeAktivieren = False
@@ -1350,7 +1350,7 @@ Partial Class AdrImport
         Me.btnNeueDatei.Location = New System.Drawing.Point(465, 543)
         Me.btnNeueDatei.Name = "btnNeueDatei"
         Me.btnNeueDatei.Size = New System.Drawing.Size(105, 37)
-        Me.btnNeueDatei.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnNeueDatei.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnNeueDatei.EvrovanClickOnEnter = False
         Me.btnNeueDatei.EvrovanImageKey = Nothing
         Me.btnNeueDatei.TabIndex = 4
@@ -1365,7 +1365,7 @@ Partial Class AdrImport
         Me.btnAdressenImportieren.Location = New System.Drawing.Point(687, 543)
         Me.btnAdressenImportieren.Name = "btnAdressenImportieren"
         Me.btnAdressenImportieren.Size = New System.Drawing.Size(105, 37)
-        Me.btnAdressenImportieren.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnAdressenImportieren.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAdressenImportieren.EvrovanClickOnEnter = False
         Me.btnAdressenImportieren.EvrovanImageKey = Nothing
         Me.btnAdressenImportieren.TabIndex = 5
@@ -1437,7 +1437,7 @@ Partial Class AdrImport
         Me.btnNummernChecken.Location = New System.Drawing.Point(576, 543)
         Me.btnNummernChecken.Name = "btnNummernChecken"
         Me.btnNummernChecken.Size = New System.Drawing.Size(105, 37)
-        Me.btnNummernChecken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnNummernChecken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnNummernChecken.EvrovanClickOnEnter = False
         Me.btnNummernChecken.EvrovanImageKey = Nothing
         Me.btnNummernChecken.TabIndex = 12

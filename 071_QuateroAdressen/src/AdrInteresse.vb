@@ -24,9 +24,9 @@ Public Class AdrInteresse
 	    ' Only one branch runs per call, checked in the order delete, update, insert. The flags
 	    ' are not reset here.
 	    If m_DeleteFlag Then
-			SqlConnector.RunSql("DELETE FROM AdressenInteressenBezeichnungen WHERE AdrInterBezID=" & m_AdrInterBezID)
+			AdrConnect.SqlConnector.RunSql("DELETE FROM AdressenInteressenBezeichnungen WHERE AdrInterBezID=" & m_AdrInterBezID)
 			' Removes the category and every address link that refers to its AdrInterBezID.
-			SqlConnector.RunSql("DELETE FROM AdressenInteressen WHERE AdrInterBezID=" & m_AdrInterBezID)
+			AdrConnect.SqlConnector.RunSql("DELETE FROM AdressenInteressen WHERE AdrInterBezID=" & m_AdrInterBezID)
 		ElseIf m_UpdateFlag Then
 			Dim oUpdate As New SqlShortUpdate("AdressenInteressenBezeichnungen", "AdrInterBezID=" & m_AdrInterBezID)
 			' Update and insert apply the same NZLeft lengths (10 and 30). Keep both in step.

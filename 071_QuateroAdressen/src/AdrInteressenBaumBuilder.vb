@@ -55,13 +55,13 @@ Public Class AdrInteressenBaumBuilder
           m_AdrIntColl.Add(AdrInters)
           ParentKey = GetInteressenParentID(AdrInters.InteressenId)
 
-          If IsStringLeer(ParentKey) Then
+          If UtilString.IsStringLeer(ParentKey) Then
             ' The node key is the interest ID. Later lookups by Node.Name rely on this.
             LoadNode = m_Baum.Nodes.Add(AdrInters.InteressenId, AdrInters.Bezeichnung)
           Else
             ' If the parent node is missing, LoadNode stays Nothing and the entry is left out of
             ' the tree, though it is still kept in the collection.
-            LoadNode = GetNodeByKey(m_Baum, ParentKey)
+            LoadNode = UtilControls.GetNodeByKey(m_Baum, ParentKey)
             If Not LoadNode Is Nothing Then
               LoadNode = LoadNode.Nodes.Add(AdrInters.InteressenId, AdrInters.Bezeichnung)
             End If
@@ -99,7 +99,7 @@ Public Class AdrInteressenBaumBuilder
     If Not AdrIntTable Is Nothing Then
       For Each AdrIntRow In AdrIntTable.Rows
         NachInterID = UtilString.NZ(AdrIntRow.Item("InteressenID"))
-        LoadNode = GetNodeByKey(m_Baum, NachInterID)
+        LoadNode = UtilControls.GetNodeByKey(m_Baum, NachInterID)
 
         If Not LoadNode Is Nothing Then
           LoadNode.Checked = True
@@ -114,7 +114,7 @@ Public Class AdrInteressenBaumBuilder
     Dim ZeigNode As TreeNode
     For Each Node As TreeNode In nNodes
       If Node.Checked Then
-        ZeigNode = GetNodeByKey(m_Baum, Node.Name)
+        ZeigNode = UtilControls.GetNodeByKey(m_Baum, Node.Name)
         If Not ZeigNode Is Nothing Then
           ZeigNode.Checked = True
           ZeigNode.ImageKey = "Haeckchen"
@@ -176,7 +176,7 @@ Public Class AdrInteressenBaumBuilder
     Dim ExpandNode As TreeNode
     For Each Key As String In ExpandKeys
       If Not Key Is Nothing Then
-        ExpandNode = GetNodeByKey(m_Baum, Key)
+        ExpandNode = UtilControls.GetNodeByKey(m_Baum, Key)
         If Not ExpandNode Is Nothing Then
           ExpandNode.Expand()
         End If

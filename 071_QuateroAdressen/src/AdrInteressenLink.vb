@@ -23,6 +23,6 @@ Public Class AdrInteressenLink
     ''' Removes all interest links of one address, matched by group and number. The categories stay.
     ''' </summary>
     Public Shared Sub DeleteAllInteressenLinks(ByVal nAdr As Adresse)
-	    SqlConnector.RunSql("DELETE FROM AdressenInteressen WHERE AdrGruppe=" & CInt(nAdr.Gruppe) & " AND AdrNr=" & nAdr.Nummer)
+	    AdrConnect.SqlConnector.RunSql("DELETE FROM AdressenInteressen WHERE AdrGruppe=" & CInt(nAdr.Gruppe) & " AND AdrNr=" & nAdr.Nummer)
     End Sub
 End Class

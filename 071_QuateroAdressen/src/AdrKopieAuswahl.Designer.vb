@@ -112,7 +112,7 @@ Partial Class AdrKopieAuswahl
 	Me.btnKopieren.Location = New System.Drawing.Point(72, 292)
 	Me.btnKopieren.Name = "btnKopieren"
 	Me.btnKopieren.Size = New System.Drawing.Size(100, 23)
-	Me.btnKopieren.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.DefaultSize
+	Me.btnKopieren.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
 	Me.btnKopieren.EvrovanClickOnEnter = false
 	Me.btnKopieren.EvrovanImageKey = ""
 	Me.btnKopieren.TabIndex = 19
@@ -126,7 +126,7 @@ Partial Class AdrKopieAuswahl
 	Me.btnAbbrechen.Location = New System.Drawing.Point(178, 292)
 	Me.btnAbbrechen.Name = "btnAbbrechen"
 	Me.btnAbbrechen.Size = New System.Drawing.Size(100, 23)
-	Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.DefaultSize
+	Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
 	Me.btnAbbrechen.EvrovanClickOnEnter = false
 	Me.btnAbbrechen.EvrovanImageKey = ""
 	Me.btnAbbrechen.TabIndex = 20

@@ -69,3 +69,51 @@ Public Class AdrKopieAuswahl
 
 	Public Property AuswahlOption As AdrKopieAuswahlOption
 End Class
+
+''' <summary>
+''' Holds the copy choices for one address group and loads and saves them in that group's registry
+''' section.
+''' </summary>
+Public Class AdrKopieAuswahlOption
+    Property Gruppe As AdrGruppe
+    Property CopyAdrKontakte As Boolean
+    Property CopyAdrNotizen As Boolean
+    Property CopyAdrSelektion As Boolean
+    Property CopyAdrInteressen As Boolean
+    Property CopyAdrHyperlinks As Boolean
+    Property CopyAdrDokumente As Boolean
+    Property CopyKDAnlagen As Boolean
+
+    Private m_RegSection As Quatero.Basis.Registry.RegistrySection = Quatero.Basis.Registry.RegistrySection.Adresse
+
+    Public Sub New(nGruppe As AdrGruppe)
+        Gruppe = nGruppe
+        ' Every group other than Kunde is stored under the Konkurrenz section, so customers and
+        ' competitors keep separate choices.
+        If Gruppe = AdrGruppe.Kunde Then
+            m_RegSection = Quatero.Basis.Registry.RegistrySection.Adresse
+        Else
+            m_RegSection = Quatero.Basis.Registry.RegistrySection.Konkurrenz
+        End If
+    End Sub
+    Public Sub LoadLocalDefaultOptionen()
+        CopyAdrKontakte = Quatero.Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrKontakte", True)
+        CopyAdrNotizen = Quatero.Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrNotizen", True)
+        CopyAdrSelektion = Quatero.Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrSelektion", True)
+        CopyAdrInteressen = Quatero.Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrInteressen", True)
+        CopyAdrHyperlinks = Quatero.Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrHyperlinks", True)
+        CopyAdrDokumente = Quatero.Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyAdrDokumente", False)
+        CopyKDAnlagen = Quatero.Basis.Registry.RegistryBool.GetSetting(m_RegSection, "CopyKDAnlagen", True)
+    End Sub
+
+    Public Sub SaveLocalDefaultOptionen()
+        Quatero.Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrKontakte", CopyAdrKontakte)
+        Quatero.Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrNotizen", CopyAdrNotizen)
+        Quatero.Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrSelektion", CopyAdrSelektion)
+        Quatero.Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrInteressen", CopyAdrInteressen)
+        Quatero.Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrHyperlinks", CopyAdrHyperlinks)
+        Quatero.Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyAdrDokumente", CopyAdrDokumente)
+        Quatero.Basis.Registry.RegistryBool.SaveSetting(m_RegSection, "CopyKDAnlagen", CopyKDAnlagen)
+    End Sub
+
+End Class

@@ -122,7 +122,7 @@ Partial Class AdrOutlookExport
         Me.cmdFestlegen.Location = New System.Drawing.Point(432, 713)
         Me.cmdFestlegen.Name = "cmdFestlegen"
         Me.cmdFestlegen.Size = New System.Drawing.Size(105, 38)
-        Me.cmdFestlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.cmdFestlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmdFestlegen.EvrovanClickOnEnter = False
         Me.cmdFestlegen.EvrovanImageKey = "Outlook"
         Me.cmdFestlegen.TabIndex = 16
@@ -138,7 +138,7 @@ Partial Class AdrOutlookExport
         Me.btnStart.Location = New System.Drawing.Point(542, 713)
         Me.btnStart.Name = "btnStart"
         Me.btnStart.Size = New System.Drawing.Size(105, 38)
-        Me.btnStart.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnStart.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnStart.EvrovanClickOnEnter = False
         Me.btnStart.EvrovanImageKey = "Outlook"
         Me.btnStart.TabIndex = 11
@@ -252,7 +252,7 @@ Partial Class AdrOutlookExport
         Me.GridOutlookFelder.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn5)
         Me.GridOutlookFelder.EvrovanDGVEditColumns = Nothing
         Me.GridOutlookFelder.EvrovanDGVRegistryKey = "EvrovanDGV_OutlookExport"
-        Me.GridOutlookFelder.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NormalCellsOnly
+        Me.GridOutlookFelder.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.GridOutlookFelder.EvrovanDGVStyle = True
         Me.GridOutlookFelder.TabIndex = 0
         '
@@ -338,7 +338,7 @@ Partial Class AdrOutlookExport
         Me.txtNullErsatz.EvrovanDataBoundProzentBox = False
         Me.txtNullErsatz.EvrovanFormatEnabled = False
         Me.txtNullErsatz.EvrovanFormatString = "#,##0.00"
-        Me.txtNullErsatz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Str
+        Me.txtNullErsatz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtNullErsatz.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtNullErsatz.EvrovanProzentAusgabeAktivieren = False
         Me.txtNullErsatz.EvrovanProzentText = "0,00000"
@@ -377,7 +377,7 @@ Partial Class AdrOutlookExport
         Me.Name = "AdrOutlookExport"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = -26
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.TopLeft
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPosition
         Me.Text = "Quatero - Outlook Export"
         Me.GroupBox1.ResumeLayout(False)
         CType(Me.BS_OutlookFelder, System.ComponentModel.ISupportInitialize).EndInit()

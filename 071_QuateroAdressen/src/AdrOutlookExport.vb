@@ -89,7 +89,7 @@ Public Class AdrOutlookExport
 
         ' The rights check runs after Outlook and the grid are set up. Without the right the form
         ' closes anyway.
-        If Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.AdrOutlookExport, True) Then Me.Close()
+        If Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.AdressenOutlookExport, True) Then Me.Close()
 
     End Sub
 
@@ -139,7 +139,7 @@ Public Class AdrOutlookExport
             ' The confirmation only appears when the selection equals the whole group, for example
             ' 250 of 250. 249 of 250 exports without asking.
             If auswahl = gesamt Then
-                If EvrovanMsgBox.Show("Wollen Sie wirklich alle " & gesamt & " Adressen exportieren?", EvrovanMsgBoxStyle.YesNo, "Exportieren", "Nicht exportieren", "OutlookExport", "AlleExportieren") <> EvrovanMsgBoxResult.Yes Then Exit Sub
+                If EvrovanMsgBox.Show("Wollen Sie wirklich alle " & gesamt & " Adressen exportieren?", EvrovanMsgBoxStyle.ButtonYesNo, "Exportieren", "Nicht exportieren", "OutlookExport", "AlleExportieren") <> EvrovanMsgBoxResult.EvrovanYes Then Exit Sub
             End If
 
             btnStart.Text = "Export abbrechen"
@@ -311,7 +311,7 @@ Public Class AdrOutlookExport
             Else
                 ' Yes clears every field the mapping can fill, so values that are no longer mapped
                 ' do not remain. No only advances the progress and skips the address.
-                If EvrovanMsgBox.Show("Es existiert ein Eintrag für " & oCon.LastNameAndFirstName & ", überschreiben?", EvrovanMsgBoxStyle.YesNo, "Überschreiben", "Nicht überschreiben", "AdrOutlookExport", "OutConUeberschreib") = EvrovanMsgBoxResult.Yes Then
+                If EvrovanMsgBox.Show("Es existiert ein Eintrag für " & oCon.LastNameAndFirstName & ", überschreiben?", EvrovanMsgBoxStyle.ButtonYesNo, "Überschreiben", "Nicht überschreiben", "AdrOutlookExport", "OutConUeberschreib") = EvrovanMsgBoxResult.EvrovanYes Then
                     With oCon
                         .Title = ""
                         .LastName = ""
@@ -549,7 +549,7 @@ Public Class AdrOutlookExport
             ' so it counts every export made while this form is open.
             If FreischaltOutlookAdd <> -60 Then
                 If anz >= 9 Then
-                    EvrovanMsgBox.Show("Solange der Outlook Export nicht Registriert ist können Maximal 10 Adressen exportiert werden." & vbCrLf & "Der Outlook Export wird geschlossen.", EvrovanMsgBoxStyle.OkOnly)
+                    EvrovanMsgBox.Show("Solange der Outlook Export nicht Registriert ist können Maximal 10 Adressen exportiert werden." & vbCrLf & "Der Outlook Export wird geschlossen.", EvrovanMsgBoxStyle.ButtonOKOnly)
                     Me.Close()
                 End If
                 anz += 1

@@ -104,7 +104,7 @@ Partial Class AdrStapelDSGVOLoeschen
         Me.btnDSGVOLöschen.Location = New System.Drawing.Point(707, 19)
         Me.btnDSGVOLöschen.Name = "btnDSGVOLöschen"
         Me.btnDSGVOLöschen.Size = New System.Drawing.Size(177, 32)
-        Me.btnDSGVOLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnDSGVOLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnDSGVOLöschen.EvrovanClickOnEnter = False
         Me.btnDSGVOLöschen.EvrovanImageKey = "Minus"
         Me.btnDSGVOLöschen.TabIndex = 13

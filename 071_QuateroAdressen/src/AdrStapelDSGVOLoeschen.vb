@@ -35,8 +35,8 @@ Public Class AdrStapelDSGVOLoeschen
         objForm.btnAnwenden.Enabled = btnEnabled
         objForm.btnExcelExport.Enabled = btnEnabled
 
-        objForm._KundeVon = NZ(cmbKundeVon.EvrovanJITSelectedText, 0)
-        objForm._KundeBis = NZ(cmbKundeBis.EvrovanJITSelectedText, 0)
+        objForm._KundeVon = UtilTypen.NZ(cmbKundeVon.EvrovanJITSelectedText, 0)
+        objForm._KundeBis = UtilTypen.NZ(cmbKundeBis.EvrovanJITSelectedText, 0)
 
         objForm.Show()
     End Sub
@@ -109,7 +109,7 @@ Public Class AdrStapelDSGVOLoeschen
     ''' </summary>
     Private Sub CmbKundePlausiVon() Handles cmbKundeVon.EvrovanJITSelectedTextChanged
         If (String.IsNullOrEmpty(cmbKundeBis.EvrovanJITSelectedText)) Or
-            (Convert(cmbKundeBis.EvrovanJITSelectedText) < Convert(cmbKundeVon.EvrovanJITSelectedText)) Then
+            (UtilTypen.Convert(cmbKundeBis.EvrovanJITSelectedText) < UtilTypen.Convert(cmbKundeVon.EvrovanJITSelectedText)) Then
             cmbKundeBis.EvrovanJITSelectedValue = cmbKundeVon.EvrovanJITSelectedText
             cmbKundeBis.EvrovanJITSelectedText = cmbKundeVon.EvrovanJITSelectedText
             cmbKundeBis.SelectedIndex = cmbKundeVon.SelectedIndex
@@ -121,7 +121,7 @@ Public Class AdrStapelDSGVOLoeschen
     ''' </summary>
     Private Sub CmbKundePlausiBis() Handles cmbKundeBis.EvrovanJITSelectedTextChanged
         If (String.IsNullOrEmpty(cmbKundeVon.EvrovanJITSelectedText)) Or
-            (Convert(cmbKundeVon.EvrovanJITSelectedText) > Convert(cmbKundeBis.EvrovanJITSelectedText)) Then
+            (UtilTypen.Convert(cmbKundeVon.EvrovanJITSelectedText) > UtilTypen.Convert(cmbKundeBis.EvrovanJITSelectedText)) Then
             cmbKundeVon.EvrovanJITSelectedValue = cmbKundeBis.EvrovanJITSelectedText
             cmbKundeVon.EvrovanJITSelectedText = cmbKundeBis.EvrovanJITSelectedText
             cmbKundeVon.SelectedIndex = cmbKundeBis.SelectedIndex

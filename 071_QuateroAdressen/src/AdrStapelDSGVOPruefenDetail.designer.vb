@@ -174,7 +174,7 @@ Partial Class AdrStapelDSGVOPruefenDetail
         Me.grdAuswahl.EvrovanDGVEnableFilter = True
         Me.grdAuswahl.EvrovanDGVFlackerfreiZeichnen = True
         Me.grdAuswahl.EvrovanDGVRegistryKey = "DSGVO_grdAuswahl"
-        Me.grdAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SycnOptionNone
+        Me.grdAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdAuswahl.EvrovanDGVStyle = True
         Me.grdAuswahl.TabIndex = 0
         '
@@ -298,7 +298,7 @@ Partial Class AdrStapelDSGVOPruefenDetail
         Me.btnExcelExport.Location = New System.Drawing.Point(1057, 485)
         Me.btnExcelExport.Name = "btnExcelExport"
         Me.btnExcelExport.Size = New System.Drawing.Size(105, 32)
-        Me.btnExcelExport.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.extraLarge
+        Me.btnExcelExport.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnExcelExport.EvrovanClickOnEnter = False
         Me.btnExcelExport.EvrovanImageKey = "Excel"
         Me.btnExcelExport.TabIndex = 15
@@ -326,7 +326,7 @@ Partial Class AdrStapelDSGVOPruefenDetail
         Me.Name = "AdrStapelDSGVOPruefenDetail"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = -63
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SycnOptionNone
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.Text = "DSGVO Details"
         CType(Me.grdAuswahl, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

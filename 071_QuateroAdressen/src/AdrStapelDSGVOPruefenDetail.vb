@@ -135,11 +135,11 @@ Public Class AdrStapelDSGVOPruefenDetail
         Dim DSGVOStarter As IDSGVOBereinigenStarter = TryCast(classloader.GetInctance(), IDSGVOBereinigenStarter)
 
         If DSGVOStarter IsNot Nothing Then
-            If EvrovanMsgBox.Show("ACHTUNG - Sie haben sich für das Löschen von Daten entschieden. Dieser Vorgang kann nicht rückgängig gemacht werden.", EvrovanMsgBoxStyle.YesNo, "JA -Daten LÖSCHEN", "NEIN - Abbrechen", "Daten löschen") = EvrovanMsgBoxResult.Yes Then
-                If EvrovanMsgBox.Show("Bitte erstellen Sie vor diesem Vorgang eine aktuelle Datensicherung. Sollten Sie keine aktuelle Sicherung haben, jetzt abbrechen", EvrovanMsgBoxStyle.YesNo,
-                               "JA - Sicherung vorhanden", "NEIN - Abbrechen", "Datensicherung") = EvrovanMsgBoxResult.Yes Then
-                    If EvrovanMsgBox.Show("Soll(en) diese(r) Kunde(n) endgültig gelöscht werden?", EvrovanMsgBoxStyle.YesNo,
-                                   "JA - die Daten löschen", "NEIN - Abbrechen", "Datensicherung") <> EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("ACHTUNG - Sie haben sich für das Löschen von Daten entschieden. Dieser Vorgang kann nicht rückgängig gemacht werden.", EvrovanMsgBoxStyle.ButtonYesNo, "JA -Daten LÖSCHEN", "NEIN - Abbrechen", "Daten löschen") = EvrovanMsgBoxResult.EvrovanYes Then
+                If EvrovanMsgBox.Show("Bitte erstellen Sie vor diesem Vorgang eine aktuelle Datensicherung. Sollten Sie keine aktuelle Sicherung haben, jetzt abbrechen", EvrovanMsgBoxStyle.ButtonYesNo,
+                               "JA - Sicherung vorhanden", "NEIN - Abbrechen", "Datensicherung") = EvrovanMsgBoxResult.EvrovanYes Then
+                    If EvrovanMsgBox.Show("Soll(en) diese(r) Kunde(n) endgültig gelöscht werden?", EvrovanMsgBoxStyle.ButtonYesNo,
+                                   "JA - die Daten löschen", "NEIN - Abbrechen", "Datensicherung") <> EvrovanMsgBoxResult.EvrovanYes Then
                         Exit Sub
                     End If
                 Else
@@ -149,16 +149,16 @@ Public Class AdrStapelDSGVOPruefenDetail
                 Exit Sub
             End If
 
-            ProgLog.Anlegen(ProgLog.EvrovanModul.unbestimmt, "Stapelbereinigen - Sicherheitsabfragen wurden bestätigt", ProgLog.Wichtigkeit.wichtig)
+            ProgLog.Anlegen(ProgLog.EvrovanModul.Allgemein, "Stapelbereinigen - Sicherheitsabfragen wurden bestätigt", ProgLog.Wichtigkeit.kritisch)
 
 
             'Sicherung
             '*****************************************************************************************
             'All is well, soll noch eine Datensicherung getätigt werden?
             '******************************************************************************************
-            If EvrovanMsgBox.Show("Soll vor dem Bereinigen eine Sicherung erstellt werden?", EvrovanMsgBoxStyle.Question) = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Soll vor dem Bereinigen eine Sicherung erstellt werden?", EvrovanMsgBoxStyle.PictureInformation) = EvrovanMsgBoxResult.EvrovanYes Then
                 Backup_Erstellen()
-                ProgLog.Anlegen(ProgLog.EvrovanModul.unbestimmt, "DSGVO-Bereinigen", ProgLog.Wichtigkeit.hoch)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.Allgemein, "DSGVO-Bereinigen", ProgLog.Wichtigkeit.sehr_kritisch)
             End If
             ' Collects only the rows in the view shown right now. A colour filter chosen
             ' earlier limits what is handed to the provider.
@@ -196,7 +196,7 @@ Public Class AdrStapelDSGVOPruefenDetail
             blnContinue = False
         Catch ex As Exception
             MsgBox(ex.ToString())
-            Quatero.Basis.ProgLog.Anlegen(Quatero.Basis.ProgLog.EvrovanModul.unbestimmt, "FEHLER - Backup wurde NICHT erzeugt - Adressen bereinigen", Quatero.Basis.ProgLog.Wichtigkeit.wichtig)
+            Quatero.Basis.ProgLog.Anlegen(Quatero.Basis.ProgLog.EvrovanModul.Allgemein, "FEHLER - Backup wurde NICHT erzeugt - Adressen bereinigen", Quatero.Basis.ProgLog.Wichtigkeit.kritisch)
         End Try
         Threading.Thread.Sleep(1000)
     End Sub
@@ -205,7 +205,7 @@ Public Class AdrStapelDSGVOPruefenDetail
     ''' </summary>
     Private Sub BW_WorkComplete(sender As Object, e As RunWorkerCompletedEventArgs)
         If objWarteBox IsNot Nothing Then objWarteBox.Close()
-        Quatero.Basis.ProgLog.Anlegen(Quatero.Basis.ProgLog.EvrovanModul.unbestimmt, "Backup wurde erzeugt - Adressen bereinigen")
+        Quatero.Basis.ProgLog.Anlegen(Quatero.Basis.ProgLog.EvrovanModul.Allgemein, "Backup wurde erzeugt - Adressen bereinigen")
         MsgBox("Datensicherung beendet")
     End Sub
 
@@ -555,10 +555,10 @@ Public Class AdrStapelDSGVOPruefenDetail
     End Sub
 
     Private Sub SetColumnFormat(grd As Controls.EvrovanDataGridView)
-        grd.SetColumnFormat("Löschen", Quatero.Controls.EvrovanDataGridViewColumnFormat.DataGridViewCheckBoxColumn)
-        grd.SetColumnFormat("Bereinigen", Quatero.Controls.EvrovanDataGridViewColumnFormat.DataGridViewCheckBoxColumn)
-        grd.SetColumnFormat("Kostenüberwachung", Quatero.Controls.EvrovanDataGridViewColumnFormat.DataGridViewCheckBoxColumn)
-        grd.SetColumnFormat("Kundendienstanlage", Quatero.Controls.EvrovanDataGridViewColumnFormat.DataGridViewCheckBoxColumn)
+        grd.SetColumnFormat("Löschen", Quatero.Controls.EvrovanDataGridViewColumnFormat.AuswahlFeld)
+        grd.SetColumnFormat("Bereinigen", Quatero.Controls.EvrovanDataGridViewColumnFormat.AuswahlFeld)
+        grd.SetColumnFormat("Kostenüberwachung", Quatero.Controls.EvrovanDataGridViewColumnFormat.AuswahlFeld)
+        grd.SetColumnFormat("Kundendienstanlage", Quatero.Controls.EvrovanDataGridViewColumnFormat.AuswahlFeld)
     End Sub
 
     ''' <summary>
@@ -568,8 +568,8 @@ Public Class AdrStapelDSGVOPruefenDetail
     Private Sub SetColumnsReadOnly(grd As Controls.EvrovanDataGridView)
         grd.SetColumnsReadOnly()
         grd.EvrovanDGVEditColumns = {"Löschen", "Bereinigen"}
-        grd.SetColumnFormat("Löschen", Quatero.Controls.EvrovanDataGridViewColumnFormat.DataGridViewCheckBoxColumn)
-        grd.SetColumnFormat("Bereinigen", Quatero.Controls.EvrovanDataGridViewColumnFormat.DataGridViewCheckBoxColumn)
+        grd.SetColumnFormat("Löschen", Quatero.Controls.EvrovanDataGridViewColumnFormat.AuswahlFeld)
+        grd.SetColumnFormat("Bereinigen", Quatero.Controls.EvrovanDataGridViewColumnFormat.AuswahlFeld)
     End Sub
     Private Sub SetColumnHeader(grd As Controls.EvrovanDataGridView)
         ' Columns(name) returns Nothing for a missing name, so each column named below must be

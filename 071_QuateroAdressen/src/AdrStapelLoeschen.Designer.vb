@@ -46,7 +46,7 @@ Partial Class AdrStapelLoeschen
         Me.btnLöschen.Location = New System.Drawing.Point(417, 19)
         Me.btnLöschen.Name = "btnLöschen"
         Me.btnLöschen.Size = New System.Drawing.Size(109, 32)
-        Me.btnLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.StandardSize
+        Me.btnLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnLöschen.EvrovanClickOnEnter = False
         Me.btnLöschen.EvrovanImageKey = "Minus"
         Me.btnLöschen.TabIndex = 13

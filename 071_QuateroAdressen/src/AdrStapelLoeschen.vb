@@ -36,7 +36,7 @@ Public Class AdrStapelLoeschen
             End If
 
             ' Any answer other than Ja cancels without deleting anything.
-            If Basis.Forms.EvrovanMsgBox.Show("'" & anz & "' Adresse/n wirklich löschen?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.Question, "Löschen", "Nicht löschen", "Adressen Stapel löschen") <> Basis.Forms.EvrovanMsgBoxResult.Ja Then
+            If Basis.Forms.EvrovanMsgBox.Show("'" & anz & "' Adresse/n wirklich löschen?", Quatero.Basis.Forms.EvrovanMsgBoxStyle.PictureInformation, "Löschen", "Nicht löschen", "Adressen Stapel löschen") <> Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
                 Exit Sub
             End If
 
@@ -70,7 +70,7 @@ Public Class AdrStapelLoeschen
             End If
 
             ' Logged even when some or all deletions failed.
-            Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.Adr, "Adressen wurden im Stapel gelöscht", Basis.ProgLog.Wichtigkeit.Mitte)
+            Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.Adressen, "Adressen wurden im Stapel gelöscht", Basis.ProgLog.Wichtigkeit.kritisch)
 
             Dim temp As AdrStapelEingrVorschau = TryCast(m_AdrStapelOption.FormStapelParent.SubFormHolder1.SubForm, AdrStapelEingrVorschau)
 

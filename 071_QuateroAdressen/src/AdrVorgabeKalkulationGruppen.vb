@@ -41,7 +41,7 @@ Public Class AdrVorgabeKalkulationGruppen
     End Function
 
     Private Sub ShowData()
-        _SqlReKalkGruppen = SqlConnector.GetDataEdit("SELECT * FROM AdrKalkulationsGruppenDefinition ORDER BY ID")
+        _SqlReKalkGruppen = AdrConnect.SqlConnector.GetDataEdit("SELECT * FROM AdrKalkulationsGruppenDefinition ORDER BY ID")
         bsGruppen.DataSource = _SqlReKalkGruppen.DataTable
         bNavGruppen.BindingSource = bsGruppen
         grdGruppen.AutoGenerateColumns = False

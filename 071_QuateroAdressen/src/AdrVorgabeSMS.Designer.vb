@@ -81,7 +81,7 @@ Partial Class AdrVorgabeSMS
         Me.btnUmstellung.Location = New System.Drawing.Point(102, 142)
         Me.btnUmstellung.Name = "btnUmstellung"
         Me.btnUmstellung.Size = New System.Drawing.Size(287, 23)
-        Me.btnUmstellung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.MiddleButton
+        Me.btnUmstellung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnUmstellung.EvrovanClickOnEnter = False
         Me.btnUmstellung.EvrovanImageKey = Nothing
         Me.btnUmstellung.TabIndex = 14
@@ -93,7 +93,7 @@ Partial Class AdrVorgabeSMS
         Me.btnVerbindungsnachweis.Location = New System.Drawing.Point(183, 113)
         Me.btnVerbindungsnachweis.Name = "btnVerbindungsnachweis"
         Me.btnVerbindungsnachweis.Size = New System.Drawing.Size(206, 23)
-        Me.btnVerbindungsnachweis.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.MiddleButton
+        Me.btnVerbindungsnachweis.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnVerbindungsnachweis.EvrovanClickOnEnter = False
         Me.btnVerbindungsnachweis.EvrovanImageKey = Nothing
         Me.btnVerbindungsnachweis.TabIndex = 13
@@ -105,7 +105,7 @@ Partial Class AdrVorgabeSMS
         Me.btnTesten.Location = New System.Drawing.Point(102, 113)
         Me.btnTesten.Name = "btnTesten"
         Me.btnTesten.Size = New System.Drawing.Size(75, 23)
-        Me.btnTesten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.MiddleButton
+        Me.btnTesten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnTesten.EvrovanClickOnEnter = False
         Me.btnTesten.EvrovanImageKey = Nothing
         Me.btnTesten.TabIndex = 12
@@ -133,7 +133,7 @@ Partial Class AdrVorgabeSMS
         Me.txtSenderNr.VorgabeInfoText = "Die Absender Telefonnummer beim senden der SMS."
         Me.txtSenderNr.VorgabeKey = "EvrovanOnline_SenderNr"
         Me.txtSenderNr.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.txtSenderNr.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.KeineAngabe
+        Me.txtSenderNr.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'EvrovanLabel2
         '
@@ -156,7 +156,7 @@ Partial Class AdrVorgabeSMS
         Me.txtKennwort.VorgabeInfoText = "Passwort für den Zugang am Quatero SMS-Server"
         Me.txtKennwort.VorgabeKey = "EvrovanOnline_Password"
         Me.txtKennwort.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.txtKennwort.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.KeineAngabe
+        Me.txtKennwort.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'EvrovanLabel1
         '
@@ -179,7 +179,7 @@ Partial Class AdrVorgabeSMS
         Me.txtBenutzerName.VorgabeInfoText = "Benutzername für den Zugang am Quatero SMS-Server."
         Me.txtBenutzerName.VorgabeKey = "EvrovanOnline_Username"
         Me.txtBenutzerName.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.txtBenutzerName.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.KeineAngabe
+        Me.txtBenutzerName.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'grpWahlfunktion
         '
@@ -201,7 +201,7 @@ Partial Class AdrVorgabeSMS
         Me.grpWahlfunktion.VorgabeKey = "TelefonWählFunktion"
         Me.grpWahlfunktion.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
         Me.grpWahlfunktion.VorgabeSelectedValue = -1
-        Me.grpWahlfunktion.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.KeineAngabe
+        Me.grpWahlfunktion.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'txtCommandLineBefehl
         '
@@ -215,7 +215,7 @@ Partial Class AdrVorgabeSMS
     " [Tel-Nummer]."
         Me.txtCommandLineBefehl.VorgabeKey = "TelefonCommandLineBefehl"
         Me.txtCommandLineBefehl.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.txtCommandLineBefehl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.KeineAngabe
+        Me.txtCommandLineBefehl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'radCmd
         '
@@ -254,7 +254,7 @@ Partial Class AdrVorgabeSMS
         Me.txtShellBefehl.VorgabeInfoText = "Shell Befehl für Telefonaufruf. Platzhalter für Telefon Nummer ist [Tel-Nummer]."
         Me.txtShellBefehl.VorgabeKey = "TelefonShellBefehl"
         Me.txtShellBefehl.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.txtShellBefehl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.KeineAngabe
+        Me.txtShellBefehl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'EvrovanRadioButton1
         '

@@ -100,7 +100,7 @@ Partial Class AdrVorgaben
         Me.GroupBox1.VorgabeKey = Nothing
         Me.GroupBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
         Me.GroupBox1.VorgabeSelectedValue = -1
-        Me.GroupBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.System
+        Me.GroupBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label8
         '
@@ -124,7 +124,7 @@ Partial Class AdrVorgaben
             "t werden."
         Me.VorgabeCheckBox10.VorgabeKey = "Adr_Wiedervorlage_AutoSize"
         Me.VorgabeCheckBox10.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer_Personal
-        Me.VorgabeCheckBox10.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Standard
+        Me.VorgabeCheckBox10.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'btneTelKonfiguration
         '
@@ -133,7 +133,7 @@ Partial Class AdrVorgaben
         Me.btneTelKonfiguration.Location = New System.Drawing.Point(223, 245)
         Me.btneTelKonfiguration.Name = "btneTelKonfiguration"
         Me.btneTelKonfiguration.Size = New System.Drawing.Size(144, 24)
-        Me.btneTelKonfiguration.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Gros
+        Me.btneTelKonfiguration.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btneTelKonfiguration.EvrovanClickOnEnter = False
         Me.btneTelKonfiguration.EvrovanImageKey = "eTel"
         Me.btneTelKonfiguration.TabIndex = 47
@@ -171,7 +171,7 @@ Partial Class AdrVorgaben
             "mehr als eine Adresse gefunden wird. "
         Me.chkAdrBaumSuchergebnisse.VorgabeKey = "AdrBaumSuchergebnisse"
         Me.chkAdrBaumSuchergebnisse.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer_Personal
-        Me.chkAdrBaumSuchergebnisse.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Standard
+        Me.chkAdrBaumSuchergebnisse.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'VorgabeCheckBox6
         '
@@ -186,7 +186,7 @@ Partial Class AdrVorgaben
             "ll. Gilt nur wenn Eigener Nummernkreis für Adressgruppen aktiv. "
         Me.VorgabeCheckBox6.VorgabeKey = "AdrUnterGruppeAuswahl_NichtMehrAnzeigen"
         Me.VorgabeCheckBox6.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer_Personal
-        Me.VorgabeCheckBox6.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Standard
+        Me.VorgabeCheckBox6.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label13
         '
@@ -209,7 +209,7 @@ Partial Class AdrVorgaben
         Me.VorgabeCheckBox5.VorgabeInfoText = "Bei Auswahl wird bei der Personalsuche auch nach Wortteilen gesucht."
         Me.VorgabeCheckBox5.VorgabeKey = "BaumUngenaueSuche"
         Me.VorgabeCheckBox5.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer_Finanzbuchhaltung
-        Me.VorgabeCheckBox5.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Standard
+        Me.VorgabeCheckBox5.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label12
         '
@@ -232,7 +232,7 @@ Partial Class AdrVorgaben
         Me.VorgabeCheckBox4.VorgabeInfoText = "Bei Auswahl wird bei der Adresssuche auch nach Wortteilen gesucht."
         Me.VorgabeCheckBox4.VorgabeKey = "BaumUngenaueSuche"
         Me.VorgabeCheckBox4.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer_Personal
-        Me.VorgabeCheckBox4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Standard
+        Me.VorgabeCheckBox4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label7
         '
@@ -255,7 +255,7 @@ Partial Class AdrVorgaben
         Me.VorgabeCheckBox2.VorgabeInfoText = "Das komplette Personal beim öffnen der Personalverwaltung öffnen."
         Me.VorgabeCheckBox2.VorgabeKey = "PersonalAlleLaden"
         Me.VorgabeCheckBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer_Personal
-        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Standard
+        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label6
         '
@@ -278,7 +278,7 @@ Partial Class AdrVorgaben
         Me.VorgabeCheckBox1.VorgabeInfoText = "Interessenbaum ist komplett aufgeklappt beim öffnen des Formulars."
         Me.VorgabeCheckBox1.VorgabeKey = "InteressenBaumAufgeklappt"
         Me.VorgabeCheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer_Personal
-        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Standard
+        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label2
         '
@@ -297,13 +297,13 @@ Partial Class AdrVorgaben
         Me.cmbAdressbaumeigenschaften.Name = "cmbAdressbaumeigenschaften"
         Me.cmbAdressbaumeigenschaften.Size = New System.Drawing.Size(176, 21)
         Me.cmbAdressbaumeigenschaften.TabIndex = 26
-        Me.cmbAdressbaumeigenschaften.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.ValueText
+        Me.cmbAdressbaumeigenschaften.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbAdressbaumeigenschaften.VorgabeDefaultValue = "0"
         Me.cmbAdressbaumeigenschaften.VorgabeInfoText = "Auswahl ob alle Baumäste zu einer Adresse angezeigt werden sollen oder nur verwen" & _
             "dete Äste."
         Me.cmbAdressbaumeigenschaften.VorgabeKey = "Suche_DetailsBaumAnsicht"
         Me.cmbAdressbaumeigenschaften.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer_Personal
-        Me.cmbAdressbaumeigenschaften.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Standard
+        Me.cmbAdressbaumeigenschaften.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label16
         '
@@ -326,7 +326,7 @@ Partial Class AdrVorgaben
         Me.chkAdressenZählen.VorgabeInfoText = "Beim Aufbau des Adressbaumes die bereits verarbeiteten Adressen hochzählen."
         Me.chkAdressenZählen.VorgabeKey = "SucheBaum_AdressenHochzaehlen"
         Me.chkAdressenZählen.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer_Personal
-        Me.chkAdressenZählen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Standard
+        Me.chkAdressenZählen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label3
         '
@@ -345,13 +345,13 @@ Partial Class AdrVorgaben
         Me.cmbVorgSuchFelder.Name = "cmbVorgSuchFelder"
         Me.cmbVorgSuchFelder.Size = New System.Drawing.Size(176, 21)
         Me.cmbVorgSuchFelder.TabIndex = 8
-        Me.cmbVorgSuchFelder.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.ValueText
+        Me.cmbVorgSuchFelder.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbVorgSuchFelder.VorgabeDefaultValue = "0"
         Me.cmbVorgSuchFelder.VorgabeInfoText = "Auswahl welche Felder bei der Baum und Erweitertensuche durchsucht werden sollen." & _
             ""
         Me.cmbVorgSuchFelder.VorgabeKey = "Suche_FelderOption"
         Me.cmbVorgSuchFelder.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer_Personal
-        Me.cmbVorgSuchFelder.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Standard
+        Me.cmbVorgSuchFelder.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'VorgabeTextBox4
         '
@@ -366,7 +366,7 @@ Partial Class AdrVorgaben
         Me.VorgabeTextBox4.VorgabeInfoText = Nothing
         Me.VorgabeTextBox4.VorgabeKey = "AdressenStatistikAbDatum"
         Me.VorgabeTextBox4.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.VorgabeTextBox4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.System
+        Me.VorgabeTextBox4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label1
         '
@@ -427,7 +427,7 @@ Partial Class AdrVorgaben
         Me.VorgabeCheckBox8.VorgabeInfoText = resources.GetString("VorgabeCheckBox8.VorgabeInfoText")
         Me.VorgabeCheckBox8.VorgabeKey = "AdressenEMailÜberEMailClient"
         Me.VorgabeCheckBox8.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.VorgabeCheckBox8.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.System
+        Me.VorgabeCheckBox8.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label5
         '
@@ -451,7 +451,7 @@ Partial Class AdrVorgaben
             "n werden."
         Me.VorgabeCheckBox9.VorgabeKey = "Adr_ProgBenutzerAlsSachbearb"
         Me.VorgabeCheckBox9.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.VorgabeCheckBox9.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.System
+        Me.VorgabeCheckBox9.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'btnRoutAdrSuchen
         '
@@ -459,7 +459,7 @@ Partial Class AdrVorgaben
         Me.btnRoutAdrSuchen.Location = New System.Drawing.Point(297, 79)
         Me.btnRoutAdrSuchen.Name = "btnRoutAdrSuchen"
         Me.btnRoutAdrSuchen.Size = New System.Drawing.Size(26, 24)
-        Me.btnRoutAdrSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnRoutAdrSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnRoutAdrSuchen.EvrovanClickOnEnter = False
         Me.btnRoutAdrSuchen.EvrovanImageKey = "Suchen"
         Me.btnRoutAdrSuchen.TabIndex = 46
@@ -486,7 +486,7 @@ Partial Class AdrVorgaben
             " soll."
         Me.txtRoutAdrNummer.VorgabeKey = "AdrStartRoutAdressNummer"
         Me.txtRoutAdrNummer.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.txtRoutAdrNummer.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.System
+        Me.txtRoutAdrNummer.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label15
         '
@@ -510,7 +510,7 @@ Partial Class AdrVorgaben
             "ie ELO Datenbank abgeändert werden."
         Me.VorgabeCheckBox7.VorgabeKey = "AdrELONamenAbleichAktiv"
         Me.VorgabeCheckBox7.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.VorgabeCheckBox7.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.System
+        Me.VorgabeCheckBox7.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label10
         '
@@ -529,12 +529,12 @@ Partial Class AdrVorgaben
         Me.cmbAdrBaumSortierung.Name = "cmbAdrBaumSortierung"
         Me.cmbAdrBaumSortierung.Size = New System.Drawing.Size(176, 21)
         Me.cmbAdrBaumSortierung.TabIndex = 40
-        Me.cmbAdrBaumSortierung.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.ValueText
+        Me.cmbAdrBaumSortierung.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbAdrBaumSortierung.VorgabeDefaultValue = "0"
         Me.cmbAdrBaumSortierung.VorgabeInfoText = "Auswahl nach was das Suchergebnis im Baum sortiert werden soll."
         Me.cmbAdrBaumSortierung.VorgabeKey = "AdrSucheBaumSort"
         Me.cmbAdrBaumSortierung.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer_Personal
-        Me.cmbAdrBaumSortierung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.System
+        Me.cmbAdrBaumSortierung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label4
         '
@@ -557,7 +557,7 @@ Partial Class AdrVorgaben
         Me.VorgabeCheckBox3.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox3.VorgabeKey = "Adr_NeueNummerUntergruppenSpez"
         Me.VorgabeCheckBox3.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.System
+        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label9
         '
@@ -581,7 +581,7 @@ Partial Class AdrVorgaben
             "ittelte Vorwahl, auch im Feld Fax eingetragen werden."
         Me.CheckBox2.VorgabeKey = "blnAdressenFaxvorwahlVorgeben"
         Me.CheckBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.CheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.System
+        Me.CheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'AdrVorgaben
         '

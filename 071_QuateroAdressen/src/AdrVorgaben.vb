@@ -39,7 +39,7 @@ Public Class AdrVorgaben
 
     Private Sub btnRoutAdrSuchen_Click(sender As Object, e As EventArgs) Handles btnRoutAdrSuchen.Click
         Dim adr As Adresse
-        adr = Adresse.Suchen(AdrGruppe.Installateure)
+        adr = Adresse.Suchen(AdrGruppe.Kunde)
         ' If the search returns no address, the start address number is left unchanged.
         If adr Is Nothing Then Exit Sub
         txtRoutAdrNummer.Text = adr.Nummer

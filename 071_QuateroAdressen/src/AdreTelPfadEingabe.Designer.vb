@@ -50,7 +50,7 @@ Partial Class AdreTelPfadEingabe
     Me.btnAbbrechen.Location = New System.Drawing.Point(450, 96)
     Me.btnAbbrechen.Name = "btnAbbrechen"
     Me.btnAbbrechen.Size = New System.Drawing.Size(99, 23)
-    Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+    Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
     Me.btnAbbrechen.EvrovanClickOnEnter = False
     Me.btnAbbrechen.EvrovanImageKey = Nothing
     Me.btnAbbrechen.TabIndex = 1
@@ -63,7 +63,7 @@ Partial Class AdreTelPfadEingabe
     Me.btnSpeichern.Location = New System.Drawing.Point(345, 96)
     Me.btnSpeichern.Name = "btnSpeichern"
     Me.btnSpeichern.Size = New System.Drawing.Size(99, 23)
-    Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+    Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
     Me.btnSpeichern.EvrovanClickOnEnter = False
     Me.btnSpeichern.EvrovanImageKey = Nothing
     Me.btnSpeichern.TabIndex = 2
@@ -80,7 +80,7 @@ Partial Class AdreTelPfadEingabe
     Me.txtPfad.EvrovanDataBoundProzentBox = False
     Me.txtPfad.EvrovanFormatEnabled = False
     Me.txtPfad.EvrovanFormatString = "#,##0.00"
-    Me.txtPfad.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleType
+    Me.txtPfad.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
     Me.txtPfad.EvrovanOnFocusCursorOnTextEnd = False
     Me.txtPfad.EvrovanOnFocusTextSelected = False
     Me.txtPfad.EvrovanProzentAusgabeAktivieren = False
@@ -94,7 +94,7 @@ Partial Class AdreTelPfadEingabe
     Me.btnDateiAuswahl.Location = New System.Drawing.Point(504, 27)
     Me.btnDateiAuswahl.Name = "btnDateiAuswahl"
     Me.btnDateiAuswahl.Size = New System.Drawing.Size(26, 24)
-    Me.btnDateiAuswahl.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Medium
+    Me.btnDateiAuswahl.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
     Me.btnDateiAuswahl.EvrovanClickOnEnter = False
     Me.btnDateiAuswahl.EvrovanImageKey = Nothing
     Me.btnDateiAuswahl.TabIndex = 3

@@ -17,7 +17,7 @@ Public Class AdreTelProvider
     Private Function CheckeTelPfad() As Boolean
         If Not IO.File.Exists(eTelProgrammPfad) Then
             If Basis.Forms.EvrovanMsgBox.Show("eTel Software Pfad nicht konfiguriert." & vbNewLine _
-                                & "Aufruf wurde abgebrochen.", Basis.Forms.EvrovanMsgBoxStyle.UserYesNo, "Konfigurieren", "Abbrechen", "eTel Notiz anlegen") = Basis.Forms.EvrovanMsgBoxResult.Yes Then
+                                & "Aufruf wurde abgebrochen.", Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNoCustum, "Konfigurieren", "Abbrechen", "eTel Notiz anlegen") = Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
 
                 eTelPfadKonfigurieren()
             End If

@@ -105,7 +105,7 @@ Public Class Adresse
         Select Case ListenArt
             Case 3
                 MsgBox("Wordapp-Drucken ist im aktuellem Programm nicht möglich. " + vbNewLine + "Sellen Sie Word auf Liste um.", MsgBoxStyle.Exclamation, "Hinweis")
-                VorgabeApp.OpenVorgabewerte(9, "Drucken", False, Nothing, 0)
+                VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Adressen, "Drucken", False, Nothing, 0)
                 Return True
 
             Case 1
@@ -490,7 +490,7 @@ Public Class Adresse
 
 
         If nNummerÄndernOption = NummerÄndernOption.AdressenZusammenführen Then
-            ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, String.Format("Adresse {0} und Adresse {1} wurden zusammengeführt.", nAdrNeu.Nummer, nAdrAlt.Nummer), ProgLog.Wichtigkeit.Normal)
+            ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, String.Format("Adresse {0} und Adresse {1} wurden zusammengeführt.", nAdrNeu.Nummer, nAdrAlt.Nummer), ProgLog.Wichtigkeit.unkritisch)
             ' Bei der Verschmelzung wird die alte Adresse in die neue integriert. Alle Eintragungen der alten Adresse (Nummer) werden in die neue verschoben. Also Telefonnummern, Dokumente etc.
 
             ' beim Zusammenführen muss die Zeilennummer anders ermittelt werden
@@ -611,7 +611,7 @@ Public Class Adresse
 
 
         Else
-            ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, String.Format("Adresse Nummer {0} wurde auf Adresse Nummer {1} geändert.", nAdrAlt.Nummer, nAdrNeu.Nummer), ProgLog.Wichtigkeit.Normal)
+            ProgLog.Anlegen(ProgLog.EvrovanModul.Adressen, String.Format("Adresse Nummer {0} wurde auf Adresse Nummer {1} geändert.", nAdrAlt.Nummer, nAdrNeu.Nummer), ProgLog.Wichtigkeit.unkritisch)
 
             ' AdressenUserdef
             sCmd.CommandText = "DELETE FROM AdressenUserdef WHERE AdrNummer=@AdrNummerNeu AND AdrGruppe=@AdrGruppeNeu"
@@ -787,12 +787,12 @@ Public Class Adresse
         oDctrELO.Show()
 
         oElo = New Elo.ELO
-        If Not oElo.Starten(Elo.ELO.WindowState.minimiert) Then
+        If Not oElo.Starten(Elo.ELO.WindowState.MINIMIZE) Then
             oDctrELO.Close()
             Return False
         End If
 
-        oElo.Feldinhalt_Aendern(Elo.ELO.FeldName.Adressnummer, nAdrAlt.Nummer.ToString, nAdrNeu.Nummer.ToString)
+        oElo.Feldinhalt_Aendern(Elo.ELO.FeldName.KdNr, nAdrAlt.Nummer.ToString, nAdrNeu.Nummer.ToString)
         oDctrELO.Close()
         Return True
     End Function
@@ -843,11 +843,11 @@ Public Class Adresse
                 Return False
             End If
 
-            If EvrovanMsgBox.Show("Möchten Sie den Namen auch in ELO abgleichen?", EvrovanMsgBoxStyle.YesNo, "Abgleichen", "Nicht abgleichen", "Adressen", "ELONameAbgleich", "ELO Bestätigung") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Möchten Sie den Namen auch in ELO abgleichen?", EvrovanMsgBoxStyle.ButtonYesNo, "Abgleichen", "Nicht abgleichen", "Adressen", "ELONameAbgleich", "ELO Bestätigung") = EvrovanMsgBoxResult.EvrovanYes Then
                 oDctrELO = New AdrNummerÄndernElo(AdrNummerÄndernElo.FeldTextOption.NameText)
                 oDctrELO.Show()
                 oElo = New Elo.ELO
-                If Not oElo.Starten(Elo.ELO.WindowState.minimiert) Then
+                If Not oElo.Starten(Elo.ELO.WindowState.MINIMIZE) Then
                     oDctrELO.Close()
                     Return False
                 End If

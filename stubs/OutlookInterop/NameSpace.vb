@@ -32,7 +32,7 @@ Namespace Global.Microsoft.Office.Interop.Outlook
         End Function
     End Class
 
-    Public Class [NameSpace]
+    Partial Public Class [NameSpace]
         Friend Shared ReadOnly Property Root As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "Outlook")
 
         Public Sub Logon()
@@ -58,7 +58,7 @@ Namespace Global.Microsoft.Office.Interop.Outlook
         End Function
     End Class
 
-    Public Class MAPIFolder
+    Partial Public Class MAPIFolder
         Friend Sub New(ByVal Name As String)
             EntryID = Name
             Directory.CreateDirectory(Path.Combine([NameSpace].Root, Name))
@@ -77,7 +77,7 @@ Namespace Global.Microsoft.Office.Interop.Outlook
     End Class
 
     ''' <summary>The appointments of a folder; as in Outlook, the first has index 1.</summary>
-    Public Class Items
+    Partial Public Class Items
         Private ReadOnly m_Dir As String
         Private ReadOnly m_List As List(Of AppointmentItem)
 

@@ -1,0 +1,138 @@
+Imports Quatero.Adressen
+Imports AdrGruppe = Quatero.Adressen.Allgemein.AdrGruppe
+Imports Quatero.Basis.Datenbank
+Imports Xunit
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>The address module (071) on the SQL Server stand-in: the address window, the import, the issue list.</summary>
+Public Class AdressenTests
+    Implements IClassFixture(Of ServerFixture)
+
+    Public Sub New(server As ServerFixture)
+        Quatero.Basis.App.IsTest = True
+    End Sub
+
+    Private Shared Sub Warten()
+        For i = 1 To 30 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+    End Sub
+
+    Private Shared Function Feld(frm As Control, Name As String) As Control
+        Return frm.Controls.Find(Name, True)(0)
+    End Function
+
+    Private Shared Function Knopf(frm As Control, Name As String) As ToolStripItem
+        Return AlleControls(frm).OfType(Of ToolStrip)().SelectMany(Function(t) t.Items.Find(Name, True)).First()
+    End Function
+
+    Private Shared Function AlleControls(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(k) {k}.Concat(AlleControls(k)))
+    End Function
+
+    <Fact>
+    Public Sub AdressfensterLegtAnFindetUndAendert()
+        Dim frm = AdrMain.CreateNeuÖffnen(AdrGruppe.Kunde)
+        Try
+            frm.Show()
+            frm.AnlegenClick()
+            Warten()
+            Dim Nummer = frm.AdrCurrentAdresse.Nummer
+            Feld(frm, "txtSuchName").Text = "Quittenhof"
+            Feld(frm, "txtName1").Text = "Quittenhof KG"
+            Feld(frm, "txtOrt").Text = "Ulm"
+            frm.FunktionenClick(False)
+            Assert.Equal(AdressenuebersichtStatus.Ansehen, frm.AnsichtStatus)
+
+            frm.AdrBaum.SucheStarten("Quittenh*")
+            Warten()
+            Assert.Equal(CStr(Nummer), CType(Feld(frm, "trvNavigation"), TreeView).Nodes(0).Name)
+
+            frm.AdrBaum.ShowDetailForm(Nummer, AdrBaum.AdressDetail.Grunddaten)
+            frm.FunktionenClick(False)
+            Assert.Equal(AdressenuebersichtStatus.Bearbeiten, frm.AnsichtStatus)
+            Feld(frm, "txtOrt").Text = "Neu-Ulm"
+            frm.FunktionenClick(False)
+
+            Dim gelesen As New Adresse(Nummer, AdrGruppe.Kunde)
+            gelesen.Nachlesen()
+            Assert.Equal("Quittenhof|Quittenhof KG|Neu-Ulm", gelesen.SuchName & "|" & gelesen.Name1 & "|" & gelesen.Ort)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+    <Fact>
+    Public Sub ImportLegtDieFreienAdressenDerDateiAn()
+        Dim vorhanden As New Adresse With {.Gruppe = AdrGruppe.Kunde}
+        Assert.True(vorhanden.AnlegenLeerSatz())
+        vorhanden.SuchName = "Bestand"
+        vorhanden.Speichern()
+        SqlConnect.RunSql("INSERT INTO AdrImportProfile (Profilname, Trennzeichen, Umschlusszeichen, ErsteZeileTitel, SpaltenVonBisStelle, Feld_NummerDefinition, Feld_SuchnameDefinition, " &
+                          "Feld_AnredeDefinition, Feld_Name1Definition, Feld_Name2Definition, Feld_Name3Definition, Feld_StraßeDefinition, Feld_LandDefinition, Feld_PLZDefinition, Feld_OrtDefinition, " &
+                          "Feld_TelefonDefinition, Feld_FaxDefinition, Feld_MobilDefinition, Feld_EMailDefinition, Feld_WebsiteDefinition, Feld_InterneBemerkungDefinition, Feld_ExterneBemerkungDefinition) " &
+                          "VALUES ('CSV', ';', '""', 1, 0, '[Feld1]', '[Feld2]', '', '[Feld2] [Feld3]', '', '', '', '', '[Feld4]', '[Feld5]', '', '', '', '', '', '', '')")
+        Dim datei = IO.Path.GetTempFileName()
+        IO.File.WriteAllLines(datei, {"Nr;Name;Vorname;PLZ;Ort",
+                                      "97001;""Birn; Gut"";Eva;89073;Ulm",
+                                      vorhanden.Nummer & ";Fremd;Max;89073;Ulm",
+                                      "97002;Zwilling;A;1;X", "97002;Zwilling;B;2;Y"})
+        Using frm As New AdrImport
+            frm.Show()
+            frm.DateiLesen(datei)
+            Dim liste = CType(CType(Feld(frm, "grdImport"), DataGridView).DataSource, BindingSource)
+            Assert.Equal({2, 1, 3, 3}, liste.List.Cast(Of DataRowView).Select(Function(r) CInt(r("TempStatus"))))
+            Assert.Equal(1, frm.AdressenImportieren())
+        End Using
+        Dim neu As New Adresse(97001, AdrGruppe.Kunde)
+        neu.Nachlesen()
+        Assert.Equal("Birn; Gut|Birn; Gut Eva|89073|Ulm", neu.SuchName & "|" & neu.Name1 & "|" & neu.PLZ & "|" & neu.Ort)
+        vorhanden.Nachlesen()
+        Assert.Equal("Bestand", vorhanden.SuchName)
+        Assert.False(Adresse.Exists(97002, AdrGruppe.Kunde))
+    End Sub
+
+    <Fact>
+    Public Sub ImportTeiltZeilenNachTrennzeichenOderFestenStellen()
+        Using frm As New AdrImport
+            Dim csv As New AdrImportProfil With {.Trennzeichen = ",", .Umschlusszeichen = """"}
+            Assert.Equal({"a", "b,""c""", ""}, frm.ZeileTeilen("a,""b,""""c"""""",", csv))
+            Dim fest As New AdrImportProfil With {.SpalteVonBisStelle = True}
+            fest.AdrImportProfilStellen.Add(New AdrImportProfil.AdrImportProfilStelle With {.FeldNummer = 2, .VonStelle = 6, .BisStelle = 9})
+            fest.AdrImportProfilStellen.Add(New AdrImportProfil.AdrImportProfilStelle With {.FeldNummer = 1, .VonStelle = 1, .BisStelle = 5})
+            fest.AdrImportProfilStellen.Add(New AdrImportProfil.AdrImportProfilStelle With {.FeldNummer = 3, .VonStelle = 10, .BisStelle = 20})
+            Assert.Equal({"4711", "Ulm", ""}, frm.ZeileTeilen("4711 Ulm  ", fest))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BuglisteNimmtEintraegeAufUndErledigteFallenHeraus()
+        Dim frm = AdrBugListe.Create()
+        Try
+            frm.Show()
+            Knopf(frm, "btnAlleBugs").PerformClick()
+            Knopf(frm, "btnAnlegen").PerformClick()
+            Dim grid = CType(Feld(frm, "grdBugs"), DataGridView)
+            Dim bs = CType(grid.DataSource, BindingSource)
+            bs.Position = bs.Count - 1
+            CType(bs.Current, DataRowView)("Bemerkung") = "Drucker streikt"
+            Knopf(frm, "btnRefresh").PerformClick()
+            Dim id = CInt(SqlConnect.GetOneValue("SELECT ID FROM AdrBugListe WHERE Bemerkung='Drucker streikt' AND Erledigt=0"))
+
+            bs.Position = bs.Find("ID", id)
+            Knopf(frm, "btnErledigt").PerformClick()
+            Assert.Equal(-1, bs.Find("ID", id))
+            Assert.True(CBool(SqlConnect.GetOneValue("SELECT Erledigt FROM AdrBugListe WHERE ID=" & id)))
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+    <Fact>
+    Public Sub TelefonnummerFindetIhreAdresseNurNachZiffern()
+        Dim adr As New Adresse With {.Gruppe = AdrGruppe.Kunde}
+        Assert.True(adr.AnlegenLeerSatz())
+        adr.SuchName = "Anrufer"
+        adr.Telefon = "0731 / 96-1234"
+        adr.Speichern()
+        Assert.Equal(adr.Nummer, AdrConnect.AdrTelefonNrSuchen("07319 61234", AdrGruppe.Kunde).Nummer)
+        Assert.Null(AdrConnect.AdrTelefonNrSuchen("07319 61234", AdrGruppe.Personal))
+    End Sub
+End Class
