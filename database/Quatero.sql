@@ -5786,8 +5786,8 @@ END
 GO
 
 -- 036_QuateroMareon: the Mareon portal's lists, one per computer (RechnerID), filled by MareonConnect
--- (companies, orders, invoices, attachments, fixed-price agreements and their rebates/surcharges),
--- the time reports' list (SbConnect), and the portal company of a small order head.
+-- (companies, orders, invoices, attachments, fixed-price agreements and their rebates/surcharges)
+-- and the time reports' list (SbConnect).
 IF OBJECT_ID(N'dbo.Mareon_UnternehmensListe') IS NULL
 CREATE TABLE Mareon_UnternehmensListe ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerID] nvarchar(100) NOT NULL,
     [UNR] nvarchar(256) NULL, [PN] nvarchar(50) NULL, [SubUNR] nvarchar(19) NULL, [Bezeichnung] nvarchar(255) NULL,
@@ -5835,10 +5835,6 @@ CREATE TABLE StundenberichtListe ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [
     [eMailID] nvarchar(100) NULL, [Datum] datetime NULL, [Von] nvarchar(255) NULL, [Status] int NULL, [XML_Dateiname] nvarchar(255) NULL,
     [PDF_Dateiname] nvarchar(255) NULL, [PDF_Groesse] int NULL)
 GO
-ALTER TABLE KleinteilKopf ADD [Mareon_UNR] nvarchar(256) NULL
-GO
-ALTER TABLE KleinteilKopf ADD [Mareon_PN] nvarchar(50) NULL
-GO
 
 -- Number ranges (049 Nummernkreise.NeueNummer, used by 036's small orders and others):
 -- NummernKreise_NeueNummerHolen gives the number after the last one of kind @Art (the kind's name in
@@ -5874,4 +5870,11 @@ BEGIN
         @Rechnung AS RechnungsNummerFound, @Vorgang AS VorgangsNummerFound, @Auftrag AS AuftragsNummerFound, @Angebot AS AngebotsNummerFound,
         0 AS PreisListenFound, 0 AS PreisSpiegelFound
 END
+GO
+GO
+-- The creditors' counter accounts (FiBuConnect.FiBuComboSetzenKredi, the FiBu account settings).
+IF OBJECT_ID(N'dbo.Auftrag_Kreditoren_Gegenkonto') IS NULL
+CREATE TABLE [dbo].[Auftrag_Kreditoren_Gegenkonto] (
+    [ID] INT IDENTITY(1,1) NOT NULL, [Konto] NVARCHAR(50) NULL, [Bezeichnung] NVARCHAR(255) NULL,
+    CONSTRAINT [PK_Auftrag_Kreditoren_Gegenkonto] PRIMARY KEY ([ID]))
 GO

@@ -47,7 +47,7 @@ Partial Class KDAnlageBearbeiten
         Me.btnSpeichern.Location = New System.Drawing.Point(237, 408)
         Me.btnSpeichern.Name = "btnSpeichern"
         Me.btnSpeichern.Size = New System.Drawing.Size(91, 23)
-        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.DefaultSize
+        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnSpeichern.EvrovanClickOnEnter = False
         Me.btnSpeichern.EvrovanImageKey = Nothing
         Me.btnSpeichern.TabIndex = 0
@@ -113,7 +113,7 @@ Partial Class KDAnlageBearbeiten
         Me.grdAnlage.EvrovanDGVColsNotInvisible = New String(-1) {}
         Me.grdAnlage.EvrovanDGVEditColumns = Nothing
         Me.grdAnlage.EvrovanDGVRegistryKey = ""
-        Me.grdAnlage.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.StyleSaveAll
+        Me.grdAnlage.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdAnlage.EvrovanDGVShowColumnsMenue = False
         Me.grdAnlage.EvrovanDGVStyle = True
         Me.grdAnlage.TabIndex = 8
@@ -153,7 +153,7 @@ Partial Class KDAnlageBearbeiten
         Me.btnAbbrechen.Location = New System.Drawing.Point(334, 408)
         Me.btnAbbrechen.Name = "btnAbbrechen"
         Me.btnAbbrechen.Size = New System.Drawing.Size(91, 23)
-        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.DefaultSize
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAbbrechen.EvrovanClickOnEnter = False
         Me.btnAbbrechen.EvrovanImageKey = Nothing
         Me.btnAbbrechen.TabIndex = 10
@@ -174,7 +174,7 @@ Partial Class KDAnlageBearbeiten
         Me.Name = "KDAnlageBearbeiten"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SizeAndLocation
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.Text = "Anlage bearbeiten"
         CType(Me.bNavAnlage, System.ComponentModel.ISupportInitialize).EndInit()
         Me.bNavAnlage.ResumeLayout(False)

@@ -49,7 +49,7 @@ Public Class KDAnlageBearbeiten
     ' All columns become read-only first, then Aktiv alone is made editable; swapping these steps
     ' would lock Aktiv again.
     grdAnlage.SetColumnsReadOnly()
-    grdAnlage.SetColumnFormat("Aktiv", EvrovanDataGridViewColumnFormat.CheckBox)
+    grdAnlage.SetColumnFormat("Aktiv", EvrovanDataGridViewColumnFormat.AuswahlFeld)
     grdAnlage.Columns("Aktiv").ReadOnly = False
     grdAnlage.EvrovanDGVEditColumns = New String() {"Aktiv"}
 

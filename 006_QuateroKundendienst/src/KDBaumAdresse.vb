@@ -20,7 +20,7 @@ Public Class KDBaumAdresse
 #Region " Constructors "
 
     Public Sub New()
-        Me.m_Gruppe = AdrGruppe.Kunden
+        Me.m_Gruppe = AdrGruppe.Kunde
     End Sub
 
     ''' <summary>

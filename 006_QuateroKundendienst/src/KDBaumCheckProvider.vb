@@ -165,14 +165,14 @@ Public Class KDBaumCheckProvider
 		Titel = "Nicht existierende Anlagen:"
 		Meldung = "Es gibt Anlagen im Baum, die nicht mehr existieren." & vbCrLf & vbCrLf & "Sollen die Anlagen aus dem Baum gelöscht werden?"
 		SqlVorschau = "SELECT KD_Baum.* FROM KD_Baum LEFT JOIN KD_Anlagen ON KD_Baum.ObjektID = KD_Anlagen.AnlageID " & _
-			" WHERE KD_Baum.Typ=" & KDObjectTyp.Anlage & " AND KD_Anlagen.AnlageID IS NULL "
+			" WHERE KD_Baum.Typ=" & KDObjectTyp.Beschreibung & " AND KD_Anlagen.AnlageID IS NULL "
 		If ShowCheckMessage(Titel, Meldung, SqlVorschau) = True Then
 			Dim dtObjectsNotExists As DataTable = SqlConnector.GetData(SqlVorschau)
 			For Each drObjectNotExists As DataRow In dtObjectsNotExists.Rows
 				Dim BaumID As Integer = UtilInt.NZ(drObjectNotExists("BaumID"))
 				Dim ObjektID As Integer = UtilInt.NZ(drObjectNotExists("ObjektID"))
 				If BaumID > 0 Then
-					KDBaumProviderBasis.BaumElementMitDatenLöschen(BaumID, KDObjectTyp.Anlage, ObjektID)
+					KDBaumProviderBasis.BaumElementMitDatenLöschen(BaumID, KDObjectTyp.Beschreibung, ObjektID)
 				End If
 			Next
 		End If
@@ -260,7 +260,7 @@ Public Class KDBaumCheckProvider
 			"	ParentID, Count(BaumID) AS Anzahl  " & _
 			"  FROM KD_Baum  " & _
 			" GROUP BY ParentID, Typ " & _
-			" HAVING Typ IN (" & KDObjectTyp.Messwert & ", " & KDObjectTyp.Faelligkeit & ", " & _
+			" HAVING Typ IN (" & KDObjectTyp.Messwerte & ", " & KDObjectTyp.Fälligkeiten & ", " & _
 				KDObjectTyp.Positionen & ", " & KDObjectTyp.Hyperlinks & ") " & _
 				" AND Count(BaumID) > 1 "
 		If ShowCheckMessage(Titel, Meldung, SqlVorschau, MessageBoxOption.OK) = True Then
@@ -277,11 +277,11 @@ Public Class KDBaumCheckProvider
 		' deleted here are caught there in the same run.
 		SqlVorschau = " SELECT * FROM KD_Anlagen" & _
 			" WHERE NOT EXISTS " & _
-			" (SELECT BaumID FROM KD_Baum WHERE KD_Baum.Typ=" & KDObjectTyp.Anlage & " AND KD_Anlagen.AnlageID=KD_Baum.ObjektID) "
+			" (SELECT BaumID FROM KD_Baum WHERE KD_Baum.Typ=" & KDObjectTyp.Beschreibung & " AND KD_Anlagen.AnlageID=KD_Baum.ObjektID) "
 		If ShowCheckMessage(Titel, Meldung, SqlVorschau) = True Then
 			SqlConnector.RunSql("DELETE FROM KD_Anlagen" & _
 					" WHERE NOT EXISTS " & _
-					" (SELECT BaumID FROM KD_Baum WHERE KD_Baum.Typ=" & KDObjectTyp.Anlage & " AND KD_Anlagen.AnlageID=KD_Baum.ObjektID) ")
+					" (SELECT BaumID FROM KD_Baum WHERE KD_Baum.Typ=" & KDObjectTyp.Beschreibung & " AND KD_Anlagen.AnlageID=KD_Baum.ObjektID) ")
 		End If
 
 
@@ -381,11 +381,11 @@ Public Class KDBaumCheckProvider
 		' they remove the broken links in both directions.
 		SqlVorschau = " SELECT * FROM KD_Fälligkeiten" & _
 			" WHERE NOT EXISTS " & _
-			" (SELECT BaumID FROM KD_Baum WHERE KD_Baum.Typ=" & KDObjectTyp.Faelligkeit & " AND KD_Fälligkeiten.BaumID=KD_Baum.BaumID) "
+			" (SELECT BaumID FROM KD_Baum WHERE KD_Baum.Typ=" & KDObjectTyp.Fälligkeiten & " AND KD_Fälligkeiten.BaumID=KD_Baum.BaumID) "
 		If ShowCheckMessage(Titel, Meldung, SqlVorschau) = True Then
 			SqlConnector.RunSql("DELETE FROM KD_Fälligkeiten" & _
 					" WHERE NOT EXISTS " & _
-					" (SELECT BaumID FROM KD_Baum WHERE KD_Baum.Typ=" & KDObjectTyp.Faelligkeit & " AND KD_Fälligkeiten.BaumID=KD_Baum.BaumID) ")
+					" (SELECT BaumID FROM KD_Baum WHERE KD_Baum.Typ=" & KDObjectTyp.Fälligkeiten & " AND KD_Fälligkeiten.BaumID=KD_Baum.BaumID) ")
 
 		End If
 
@@ -398,14 +398,14 @@ Public Class KDBaumCheckProvider
 			"Sollen die Fälligkeiten Verweise aus dem Baum gelöscht werden?"
 		SqlVorschau = " SELECT KD_Baum.* " & _
 			" FROM KD_Baum LEFT JOIN KD_Fälligkeiten ON KD_Baum.BaumID = KD_Fälligkeiten.BaumID " & _
-			" WHERE KD_Baum.Typ=" & KDObjectTyp.Faelligkeit & " AND KD_Fälligkeiten.BaumID IS NULL "
+			" WHERE KD_Baum.Typ=" & KDObjectTyp.Fälligkeiten & " AND KD_Fälligkeiten.BaumID IS NULL "
 		If ShowCheckMessage(Titel, Meldung, SqlVorschau) = True Then
 			' The self-join alias b lets the LEFT JOIN condition pick the rows, while
 			' b.BaumID=KD_Baum.BaumID limits the DELETE to exactly the nodes shown in the
 			' preview.
 			SqlConnector.RunSql("  DELETE FROM KD_Baum WHERE EXISTS" & _
 					"(SELECT * FROM KD_Baum As b LEFT JOIN KD_Fälligkeiten ON b.BaumID = KD_Fälligkeiten.BaumID " & _
-					" WHERE b.Typ=" & KDObjectTyp.Faelligkeit & " AND KD_Fälligkeiten.BaumID IS NULL " & _
+					" WHERE b.Typ=" & KDObjectTyp.Fälligkeiten & " AND KD_Fälligkeiten.BaumID IS NULL " & _
 						"AND b.BaumID=KD_Baum.BaumID) ")
 		End If
 
@@ -418,11 +418,11 @@ Public Class KDBaumCheckProvider
 			"Sollen die Messwerte gelöscht werden?"
 		SqlVorschau = " SELECT * FROM KD_Meßwerte" & _
 			" WHERE NOT EXISTS " & _
-			" (SELECT BaumID FROM KD_Baum WHERE KD_Baum.Typ=" & KDObjectTyp.Messwert & " AND KD_Meßwerte.BaumID=KD_Baum.BaumID) "
+			" (SELECT BaumID FROM KD_Baum WHERE KD_Baum.Typ=" & KDObjectTyp.Messwerte & " AND KD_Meßwerte.BaumID=KD_Baum.BaumID) "
 		If ShowCheckMessage(Titel, Meldung, SqlVorschau) = True Then
 			SqlConnector.RunSql("DELETE FROM KD_Meßwerte" & _
 					" WHERE NOT EXISTS " & _
-					" (SELECT BaumID FROM KD_Baum WHERE KD_Baum.Typ=" & KDObjectTyp.Messwert & " AND KD_Meßwerte.BaumID=KD_Baum.BaumID) ")
+					" (SELECT BaumID FROM KD_Baum WHERE KD_Baum.Typ=" & KDObjectTyp.Messwerte & " AND KD_Meßwerte.BaumID=KD_Baum.BaumID) ")
 		End If
 
 

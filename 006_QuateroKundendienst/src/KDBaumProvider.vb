@@ -220,12 +220,12 @@ Public Class KDBaumProvider
             ' fragen ob soll kd eingerichtet werden
             If Not _AnlegenFrage Then Return Nothing
             Dim SMB As New EvrovanMsgBox("Es sind für Kunde " & AdrToSearch.Nummer & " noch keine Kundendienstdaten vorhanden." + vbNewLine + _
-                                            "Sollen Daten angelegt werden?", EvrovanMsgBoxStyle.YesNo, "Anlegen", "Nicht anlegen", "Kundendienst Frage", "FormName", "Tag")
+                                            "Sollen Daten angelegt werden?", EvrovanMsgBoxStyle.ButtonYesNo, "Anlegen", "Nicht anlegen", "Kundendienst Frage", "FormName", "Tag")
             With SMB
                 .StartPosition = FormStartPosition.Manual
                 .DesktopLocation = New Point(_MainForm.Location.X + 100, _MainForm.Location.Y + 100)
                 .ShowDialog()
-                If .Result = EvrovanMsgBoxResult.Yes Then
+                If .Result = EvrovanMsgBoxResult.EvrovanYes Then
                     Dim BaumRoot As New KDBaum()
                     ' ParentID 0 marks a root element, which is always an address.
                     BaumRoot.ParentID = 0
@@ -253,7 +253,7 @@ Public Class KDBaumProvider
         BildName = CStr(IIf(_IsParkhaus, "Parkhaus", "Haus"))
         Text = ""
         If _KDBaumTextAktiv Then
-            Text = KDVorgabeAdrBaumText.GetVorgabeAdressBaumText(BaumAdr)
+            Text = AdrGlobaleVorgaben.GetVorgabeAdressBaumText(BaumAdr)
         Else
             Text = BaumAdr.GetStandardBaumText()
         End If
@@ -483,13 +483,13 @@ Public Class KDBaumProvider
         Dim ObjectFilter, AllgFilter As String
         ObjectFilter = "Gruppe" & "=" & BaumAdr.Gruppe & " AND Kundennummer" & "=" & BaumAdr.Nummer
         AllgFilter = ObjectFilter
-        Return SqlConnector.DCount("Nummer", "KleinteilKopf", AllgFilter)
+        Return Allgemein.KDConnect.SqlConnector.DCount("Nummer", "KleinteilKopf", AllgFilter)
     End Function
     Private Function GetAnzahlVorgängeByAnlage(ByVal Anlage As KDAnlage) As Integer
         Dim ObjectFilter, AllgFilter As String
         ObjectFilter = "AusstattungsNummer" & "=" & Anlage.AnlageID
         AllgFilter = ObjectFilter
-        Return SqlConnector.DCount("Nummer", "KleinteilKopf", AllgFilter)
+        Return Allgemein.KDConnect.SqlConnector.DCount("Nummer", "KleinteilKopf", AllgFilter)
     End Function
 
     Private Sub BaumAddElements(ByVal BaumAdr As KDBaumAdresse, ByVal SearchBaumAdr As KDBaumAdresse, ByVal ParentAnlage As KDAnlage, ByVal ParentNode As TreeNode,
@@ -498,7 +498,7 @@ Public Class KDBaumProvider
         Dim Tab As DataTable
 
         If ParentBaumElement Is Nothing Then Return
-        Cmd = SqlConnector.CreateSqlCommand()
+        Cmd = Allgemein.KDConnect.SqlConnector.CreateSqlCommand()
         '  erst einmal return Tabelle mit den Typ und ihre Anzahl
         Cmd.CommandText = " SELECT KD_Baum.Typ, Count(KD_Baum.Typ) AS Anzahl " & _
                           " FROM KD_Baum INNER JOIN KD_Typen ON KD_Baum.Typ = KD_Typen.Typ " & _
@@ -507,7 +507,7 @@ Public Class KDBaumProvider
 
         Cmd.Parameters.AddWithValue("@ParentID", ParentBaumElement.BaumID)
 
-        Tab = SqlConnector.GetData(Cmd)
+        Tab = Allgemein.KDConnect.SqlConnector.GetData(Cmd)
 
         If Not Tab Is Nothing AndAlso Tab.Rows.Count > 0 Then
             For Each Row As DataRow In Tab.Rows
@@ -528,7 +528,7 @@ Public Class KDBaumProvider
                     NewParentNode = Nothing
                     If Typ = KDObjectTyp.Adresse Then
                         NewParentNode = BaumAddAdressen(BaumAdr, ParentNode, Anzahl)
-                    ElseIf Typ = KDObjectTyp.Anlage Then
+                    ElseIf Typ = KDObjectTyp.Beschreibung Then
                         NewParentNode = BaumAddAnlagen(BaumAdr, ParentNode, Anzahl)
                     Else
                         NewParentNode = ParentNode
@@ -644,7 +644,7 @@ Public Class KDBaumProvider
         Dim Tab As DataTable
         ' Datum is the invoice date when present, otherwise the entry date. Rows are ordered
         ' newest entry first.
-        Tab = SqlConnector.GetData("SELECT CASE WHEN [RechnungsDatum] IS NULL THEN [ErfassungsDatum] ELSE [Rechnungsdatum] END As Datum, Nummer, " & _
+        Tab = Allgemein.KDConnect.SqlConnector.GetData("SELECT CASE WHEN [RechnungsDatum] IS NULL THEN [ErfassungsDatum] ELSE [Rechnungsdatum] END As Datum, Nummer, " & _
              " Bezeichnung, 0 As Gesamt " & _
              " FROM KleinteilKopf " & _
              " WHERE Gruppe=1 AND " & WhereFilter & " ORDER BY ErfassungsDatum DESC")
@@ -685,7 +685,7 @@ Public Class KDBaumProvider
                 If Not SearchBaumAdr Is Nothing AndAlso NewBaumAdr.Nummer = SearchBaumAdr.Nummer Then
                     _SearchAdrNode = Node
                 End If
-            Case KDObjectTyp.Anlage
+            Case KDObjectTyp.Beschreibung
                 ' An installation element becomes ParentAnlage for its descendants, so their
                 ' Vorgänge, due dates and detail views refer to it. Other element types pass the
                 ' inherited context on unchanged.
@@ -707,7 +707,7 @@ Public Class KDBaumProvider
                 Node = BaumAddHyperlinks(BaumAdr, BaumElement, ParentNode, ParentAnlage)
             Case KDObjectTyp.Checkliste
                 Node = BaumAddCheckListe(BaumAdr, BaumElement, ParentNode, ParentAnlage)
-            Case KDObjectTyp.Dokumente
+            Case KDObjectTyp.Bilder
                 Node = BaumAddBilder(BaumAdr, BaumElement, ParentNode, ParentAnlage)
             Case KDObjectTyp.IndividuelleCheckliste
                 Node = BaumAddIndividCheckListe(BaumAdr, BaumElement, ParentNode, ParentAnlage)
@@ -737,7 +737,7 @@ Public Class KDBaumProvider
         Dim Cmd As SqlClient.SqlCommand
         Dim Tab As DataTable
 
-        Cmd = SqlConnector.CreateSqlCommand()
+        Cmd = Allgemein.KDConnect.SqlConnector.CreateSqlCommand()
 
         '  erst einmal return Tabelle mit den Baum Elementen
         Cmd.CommandText = ""
@@ -767,7 +767,7 @@ Public Class KDBaumProvider
             ' column of the Adressen table or the alias below.
             Cmd.CommandText += " LEFT JOIN Adressen As a ON a.Gruppe=1 AND a.Nummer=b.ObjektID " & _
                 " LEFT JOIN AdrGruppe As ag ON ag.Nummer=a.UnterGruppe WHERE b.ParentID=@ParentID AND b.Typ=@Typ " & ObjektIDFilt & " ORDER BY " & Orderby
-        ElseIf nTyp = KDObjectTyp.Anlage Then
+        ElseIf nTyp = KDObjectTyp.Beschreibung Then
             ' Any setting other than Bezeichnung sorts installations by ObjektID.
             If _KDBaumAnlageSortierung = KdBaumAnlagenSortierOption.Bezeichnung Then
                 Cmd.CommandText += " LEFT JOIN KD_Anlagen As ka ON ka.AnlageID=b.ObjektID " & _
@@ -787,7 +787,7 @@ Public Class KDBaumProvider
         Cmd.Parameters.AddWithValue("@ParentID", nParentID)
         Cmd.Parameters.AddWithValue("@Typ", nTyp)
 
-        Tab = SqlConnector.GetData(Cmd)
+        Tab = Allgemein.KDConnect.SqlConnector.GetData(Cmd)
 
         If Not Tab Is Nothing Then
             For Each Row As DataRow In Tab.Rows
@@ -873,14 +873,14 @@ Public Class KDBaumProvider
         Return Nothing
     End Function
 
-    Public Sub Init()
+    Public Sub Init() Implements IKDBaumProvider.Init
         LoadVorgabewerte()
         ' The image list must be set before LoadAnlagenPictures, which returns at once when none
         ' is present.
-        _Baum.ImageList = Bilder.ImageListMenueImage
+        _Baum.ImageList = App.Bilder.ImageListMenueImage
         LoadAnlagenPictures()
     End Sub
-    Public Sub SetProviderParameters(ByVal nBaum As TreeView, ByVal nMainNode As TreeNode, ByVal nMainForm As IBaumMainForm)
+    Public Sub SetProviderParameters(ByVal nBaum As TreeView, ByVal nMainNode As TreeNode, ByVal nMainForm As IBaumMainForm) Implements IKDBaumProvider.SetProviderParameters
         ' A main node switches the provider to main-node mode. The 2-argument constructor sets
         ' TreeView mode again afterwards.
         If Not nMainNode Is Nothing Then
@@ -932,7 +932,7 @@ Public Class KDBaumProvider
             If BSA.Nummer = Adresse.Nummer Then
                 AdresseNode = AdresseLetzteParentAdresse
             Else
-                AdresseNode = New Adresse(BSA.Nummer, AdrGruppe.Adressen)
+                AdresseNode = New Adresse(BSA.Nummer, AdrGruppe.Kunde)
             End If
             ' Each address number appears once. A missing former parent is skipped.
             If Not AdresseNode Is Nothing AndAlso Not AdrsForAnzeige.Contains(AdresseNode.Nummer) Then ' muss eigentlich gefunden werden in Method
@@ -952,7 +952,7 @@ Public Class KDBaumProvider
             ' The moved address now hangs below another one and is removed from the list, so it is
             ' not built as a separate root.
             If BSA.Nummer <> Adresse.Nummer Then
-                AdrsForAnzeige.Add(New Adresse(BSA.Nummer, AdrGruppe.Adressen))
+                AdrsForAnzeige.Add(New Adresse(BSA.Nummer, AdrGruppe.Kunde))
             End If
         Next
         ShowAdressen(AdrsForAnzeige)
@@ -974,12 +974,12 @@ Public Class KDBaumProvider
         Dim UngenaueSuche As Boolean = RegistryBool.GetSetting(RegistrySection.Baum, "BaumUngenaueSuche", True)
         Dim AdrList As KDBaumAdresseCollection
 
-        AdrList = KDConnect.DatenSucheNeuResultKDBaumAdressObjects(SuchBegriff, AdrGruppe.Adressen, _SuchFelderOption, UngenaueSuche)
+        AdrList = KDConnect.DatenSucheNeuResultKDBaumAdressObjects(SuchBegriff, AdrGruppe.Kunde, _SuchFelderOption, UngenaueSuche)
         ' With more than one hit the multi-selection dialog decides which addresses are shown. No
         ' tree is built directly.
         If Not AdrList Is Nothing AndAlso AdrList.Count > 1 Then
             Dim AdrColl As AdresseCollection
-            AdrColl = Adresse.SuchenMehrfachAuswahl(AdrGruppe.Adressen, SuchBegriff, False)
+            AdrColl = Adresse.SuchenMehrfachAuswahl(AdrGruppe.Kunde, SuchBegriff, False)
             If Not AdrColl Is Nothing Then
                 If AdrColl.Count > 0 Then
                     ' SuchBegriff is ByRef, and the caller receives an empty term once addresses
@@ -1014,7 +1014,7 @@ Public Class KDBaumProvider
         End If
 
     End Sub
-    Public Sub ShowAdresse(ByVal nSuchAdr As Adresse)
+    Public Sub ShowAdresse(ByVal nSuchAdr As Adresse) Implements IKDBaumProvider.ShowAdresse
         Dim AdrsForAnzeige As New AdresseCollection(nSuchAdr)
         ShowAdressen(AdrsForAnzeige)
     End Sub
@@ -1307,13 +1307,13 @@ Public Class KDBaumProvider
                         ' An element must not go below its own subtree. That would form a cycle
                         ' which the tree build only stops after 30 levels.
                         If Not KDBaumProviderBasis.IsChildID(SourceTag.KDBaumObject.BaumID, ContainerTag.KDBaumObject.BaumID) Then
-                            If EvrovanMsgBox.Show("Soll '" + Source.Text + "' nach '" + Target.Text + "' verschoben werden?", EvrovanMsgBoxStyle.OkCancel, "Verschieben", "Abbrechen", "KDBaum", "Element verschieben", "Element verschieben") = EvrovanMsgBoxResult.Yes Then
+                            If EvrovanMsgBox.Show("Soll '" + Source.Text + "' nach '" + Target.Text + "' verschoben werden?", EvrovanMsgBoxStyle.ButtonYesNo, "Verschieben", "Abbrechen", "KDBaum", "Element verschieben", "Element verschieben") = EvrovanMsgBoxResult.EvrovanYes Then
                                 KDBaumProviderBasis.BaumElementVerschieben(SourceTag.KDBaumObject.BaumID, ContainerTag.KDBaumObject.BaumID)
                                 ' A moved address is removed from the shown list so that it
                                 ' appears inside its new parent. Any other element is shown by
                                 ' rebuilding the last view with that element selected.
                                 If SourceTag.KDBaumObject.Typ = KDObjectTyp.Adresse Then
-                                    LetzteSuchAuswahlAnzeigenUndSpezielleAdresseEntfernen(New Adresse(SourceTag.KDBaumObject.ObjektID, AdrGruppe.Adressen), SourceTag.KDBaumObject.BaumID)
+                                    LetzteSuchAuswahlAnzeigenUndSpezielleAdresseEntfernen(New Adresse(SourceTag.KDBaumObject.ObjektID, AdrGruppe.Kunde), SourceTag.KDBaumObject.BaumID)
                                 Else
                                     LetzteSuchAuswahlAnzeigen(SourceTag.KDBaumObject.BaumID)
                                 End If
@@ -1332,13 +1332,13 @@ Public Class KDBaumProvider
                     If SourceTag.KDBaumObject.Typ <> KDObjectTyp.Adresse Then
                         MsgBox("Nur Adressen dürfen ein Stammelement sein.", MsgBoxStyle.Exclamation, "Element verschieben")
                     Else
-                        If EvrovanMsgBox.Show("Soll '" + Source.Text + "' nach oben verschoben werden?", EvrovanMsgBoxStyle.OkCancel, "Verschieben", "Abbrechen", "KDBaum", "Element verschieben", "Element verschieben") = EvrovanMsgBoxResult.Yes Then
+                        If EvrovanMsgBox.Show("Soll '" + Source.Text + "' nach oben verschoben werden?", EvrovanMsgBoxStyle.ButtonYesNo, "Verschieben", "Abbrechen", "KDBaum", "Element verschieben", "Element verschieben") = EvrovanMsgBoxResult.EvrovanYes Then
                             Dim ParentAdr As Adresse
                             ' The former parent address must be read before the move. Afterwards
                             ' the element's ParentID is 0 and the link to it is gone.
                             ParentAdr = GetParentAdresseFromParentID(SourceTag.KDBaumObject.ParentID)
                             KDBaumProviderBasis.BaumElementVerschieben(SourceTag.KDBaumObject.BaumID, 0) ' ParentID=0 heisst RootNode
-                            LetzteSuchAuswahlUndZusätzlicheAdresseAnzeigen(New Adresse(SourceTag.KDBaumObject.ObjektID, AdrGruppe.Adressen), ParentAdr, SourceTag.KDBaumObject.BaumID)
+                            LetzteSuchAuswahlUndZusätzlicheAdresseAnzeigen(New Adresse(SourceTag.KDBaumObject.ObjektID, AdrGruppe.Kunde), ParentAdr, SourceTag.KDBaumObject.BaumID)
                         End If
                     End If
                 End If
@@ -1621,7 +1621,7 @@ Public Class KDBaumProvider
 
 #Region "PopUp"
 
-    Public Sub CreatePopUpMenueBaum()
+    Public Sub CreatePopUpMenueBaum() Implements IKDBaumProvider.CreatePopUpMenueBaum
         Dim BaumTag As KDBaumTag = Nothing
         If Not _Baum.SelectedNode Is Nothing Then
             BaumTag = TryCast(_Baum.SelectedNode.Tag, KDBaumTag)
@@ -1858,7 +1858,7 @@ Public Class KDBaumProvider
     Public Sub LoadVorgabewerte() Implements IKDBaumProvider.LoadVorgabewerte
         KDBaumProviderBasis.CheckKundendienstFontSizes()
         _SuchFelderOption = CType(RegistryInt.GetSetting(RegistrySection.Formularposition, "Suche_FelderOption", 0), AdrSuchFelderOption)
-        _KDBaumFont = KDVorgabeAdrBaumText.GetVorgabeAdressBaumFontDefaultValue()
+        _KDBaumFont = AdrGlobaleVorgaben.GetVorgabeAdressBaumFontDefaultValue()
         ' Every part of the font is read from the registry, with the default address tree font
         ' filling in any value that is missing.
         _KDBaumFont = New Font(RegistryStr.GetSetting(RegistrySection.Baum, "KDBaumSchriftName", _KDBaumFont.Name), CSng(RegistryDouble.GetSetting(RegistrySection.Baum, "KDBaumSchriftSize", _KDBaumFont.Size)), CType(RegistryInt.GetSetting(RegistrySection.Baum, "KDBaumSchriftStyle", _KDBaumFont.Style), FontStyle), GraphicsUnit.Point)
@@ -1884,7 +1884,7 @@ Public Class KDBaumProvider
 
         ' Without the edit right, BearbeitenStatus stays False. The property setter also refuses
         ' to set it back to True.
-        _ZugriffsrechtKundendienstBearbeiten = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.KundendienstBearbeiten)
+        _ZugriffsrechtKundendienstBearbeiten = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Zusatzmodul_Kundendienst)
         If Not _ZugriffsrechtKundendienstBearbeiten Then
             _BearbeitenStatus = False
         End If
@@ -1892,7 +1892,7 @@ Public Class KDBaumProvider
     End Sub
 
     Public Sub OpenEinstellungenKundendienst() Implements IKDBaumProvider.OpenEinstellungenKundendienst
-        OpenProgramOptions(VorgabeParentNode.Kundendienst.ToString(), "Vorgaben", Nothing, Nothing, True, Nothing, ProgramOptionsNavBaum.ProgramOptions)
+        ProgramOptionsAufruf.OpenProgramOptions(VorgabeParentNode.Kundendienst.ToString(), "Vorgaben", Nothing, Nothing, True, Nothing, ProgramOptionsNavBaum.Evrovan)
         LoadVorgabewerte()
     End Sub
 
@@ -1921,7 +1921,7 @@ Public Class KDBaumProvider
         Select Case MenuItem.Text
             Case KDBaumElementOption.Adresse.ToString
                 Dim Adr As Adresse
-                Adr = Adresse.Suchen(AdrGruppe.Adressen)
+                Adr = Adresse.Suchen(AdrGruppe.Kunde)
                 If Not Adr Is Nothing Then
                     ' An address may own service data only once, so an address that already has it
                     ' cannot be added again.
@@ -1932,7 +1932,7 @@ Public Class KDBaumProvider
                     NewBaumID = KDBaumProviderBasis.AddChild(ParentBaumID, KDObjectTyp.Adresse, Adr.Nummer)
                 End If
             Case "Adresse neu anlegen"
-                Dim FormAnlegen As New AdrAnlegenKlein(AdrGruppe.Adressen)
+                Dim FormAnlegen As New AdrAnlegenKlein(AdrGruppe.Kunde)
                 If FormAnlegen.ShowDialog <> Windows.Forms.DialogResult.OK Then
                     ' nichts machen
                 Else
@@ -1956,7 +1956,7 @@ Public Class KDBaumProvider
                         ' The equipment lines from the macro are created before the installation
                         ' is linked under the parent.
                         KDAusstattungProvider.AusstattungsZeilenNeuAnlegen(Anlage.MakroID, Anlage.AnlageID)
-                        NewBaumID = KDBaumProviderBasis.AddChild(ParentBaumID, KDObjectTyp.Anlage, Anlage.AnlageID)
+                        NewBaumID = KDBaumProviderBasis.AddChild(ParentBaumID, KDObjectTyp.Beschreibung, Anlage.AnlageID)
                     End If
                 End If
             Case KDBaumElementOption.Fälligkeiten.ToString
@@ -1998,7 +1998,7 @@ Public Class KDBaumProvider
                 Dim NewPathID As Integer
                 NewPathID = KDBilderProvider.BilderPfadAnlegen() ' Leerer Pfad
                 If NewPathID <= 0 Then Return
-                NewBaumID = KDBaumProviderBasis.AddChild(ParentBaumID, KDObjectTyp.Dokumente, NewPathID)
+                NewBaumID = KDBaumProviderBasis.AddChild(ParentBaumID, KDObjectTyp.Bilder, NewPathID)
         End Select
         ' The last view is rebuilt even when nothing was added. With NewBaumID 0 no element is
         ' selected.
@@ -2019,7 +2019,7 @@ Public Class KDBaumProvider
         Select Case MenuItem.Text
             Case "Adresse ersetzen"
                 Dim NewBaumAdresse As Adresse
-                NewBaumAdresse = Adresse.Suchen(AdrGruppe.Adressen)
+                NewBaumAdresse = Adresse.Suchen(AdrGruppe.Kunde)
                 If Not NewBaumAdresse Is Nothing Then
                     If NewBaumAdresse.ExistsKundendienst Then
                         MsgBox("Die Adresse ist schon im Baum vorhanden.", MsgBoxStyle.Exclamation, "Adresse ersetzen")
@@ -2056,7 +2056,7 @@ Public Class KDBaumProvider
         DestBaumID = GetBaumID(sender)
         If DestBaumID <= 0 Then Return
         Dim Adresse As Adresse
-        Adresse = Adresse.Suchen(AdrGruppe.Adressen)
+        Adresse = Adresse.Suchen(AdrGruppe.Kunde)
         If Not Adresse Is Nothing Then
             SourceBaumID = GetBaumIDFromObjectID(KDObjectTyp.Adresse, Adresse.Nummer)
             If DestBaumID = SourceBaumID Then
@@ -2125,7 +2125,7 @@ Public Class KDBaumProvider
         DetailFormSpeichern()
         Dim KDStapelOptionen As New KDStapelOption(KDStapelListeFunkAuswahl.Listen)
         KDStapelOptionen.KDStapelAnsichtAuswahl = KDStapelAnsichtOption.Stapel
-        KDStapelOptionen.KDStapelVerwendungAuswahl = KDStapelProvider.KDStapelVerwendung.PrintSerieBrief
+        KDStapelOptionen.KDStapelVerwendungAuswahl = KDStapelProvider.KDStapelVerwendung.Eingrenzung
         KDStapelOptionen.KDStapelFilter.FilterID = BaumID
         ' Embedded in the main form, the view switches to batch processing. In main-node mode a
         ' separate batch window opens, as an MDI child when a parent exists.
@@ -2183,7 +2183,7 @@ Public Class KDBaumProvider
         Select Case MenuItem.Text
             Case "Regieauftrag erstellen"
                 ' In test mode no Access procedures are started.
-                If Not CheckIsTest() Then
+                If Not App.CheckIsTest() Then
                     If Not BaumTag.BaumAdresse Is Nothing Then
                         Dim RootAdresse As Adresse
                         RootAdresse = KDBaumProviderBasis.GetRootAdresseFromBaumID(BaumID)
@@ -2191,11 +2191,11 @@ Public Class KDBaumProvider
                         ' passed first and the selected one second.
                         If Not RootAdresse Is Nothing AndAlso RootAdresse.Nummer <> BaumTag.BaumAdresse.Nummer Then
                             ' Vorgangsadresse erstellen
-                            AccessApplication.Run("ActivateAccess")
-                            AccessApplication.Run("KleinteileAnlegen", RootAdresse.Gruppe, RootAdresse.Nummer, "", BaumTag.BaumAdresse.Gruppe, BaumTag.BaumAdresse.Nummer)
+                            App.AccessApplication.Run("ActivateAccess")
+                            App.AccessApplication.Run("KleinteileAnlegen", RootAdresse.Gruppe, RootAdresse.Nummer, "", BaumTag.BaumAdresse.Gruppe, BaumTag.BaumAdresse.Nummer)
                         Else
-                            AccessApplication.Run("ActivateAccess")
-                            AccessApplication.Run("KleinteileAnlegen", BaumTag.BaumAdresse.Gruppe, BaumTag.BaumAdresse.Nummer)
+                            App.AccessApplication.Run("ActivateAccess")
+                            App.AccessApplication.Run("KleinteileAnlegen", BaumTag.BaumAdresse.Gruppe, BaumTag.BaumAdresse.Nummer)
                         End If
                     End If
                 End If
@@ -2231,11 +2231,11 @@ Public Class KDBaumProvider
 
         AdrContainer = KDBaumProviderBasis.GetRootAdresseFromBaumID(BaumID)
 
-        If Not CheckIsTest() Then
+        If Not App.CheckIsTest() Then
             If Not AdrContainer Is Nothing AndAlso AdrContainer.Nummer <> AdrID Then
-                AccessApplication.Run("AdrVerwProjektauftragMitBaustelleErstellen", AdrContainer.Nummer, AdrID)
+                App.AccessApplication.Run("AdrVerwProjektauftragMitBaustelleErstellen", AdrContainer.Nummer, AdrID)
             Else
-                AccessApplication.Run("AdrVerwProjektauftragErstellen", AdrID)
+                App.AccessApplication.Run("AdrVerwProjektauftragErstellen", AdrID)
             End If
         End If
 
@@ -2280,7 +2280,7 @@ Public Class KDBaumProvider
 
     Protected Sub popUp_EinsätzeZeiten_Click(ByVal sender As Object, ByVal e As EventArgs)
         ' In test mode the Access cost view is not opened.
-        If CheckIsTest() Then Return
+        If App.CheckIsTest() Then Return
 
         Dim BaumID, ObjektID As Integer
         BaumID = GetBaumID(sender)
@@ -2291,7 +2291,7 @@ Public Class KDBaumProvider
         ObjektID = KDBaumProviderBasis.GetObjectIDFromBaumID(BaumID)
         If ObjektID <= 0 Then Return
 
-        AccessApplication.Run("KD_EinsätzeZeiten_KostenAnzeigen", Adresse.Nummer, ObjektID)
+        App.AccessApplication.Run("KD_EinsätzeZeiten_KostenAnzeigen", Adresse.Nummer, ObjektID)
 
     End Sub
 
@@ -2300,8 +2300,8 @@ Public Class KDBaumProvider
         Dim Text As String
         Text = UtilString.NZ(_Baum.SelectedNode.Text).Replace("&", "&&")
         ' DefaultRightButton makes "Nicht löschen" the default answer.
-        If EvrovanMsgBox.Show("'" & Text & "' wirklich löschen?", EvrovanMsgBoxStyle.YesNo Or EvrovanMsgBoxStyle.DefaultRightButton,
-                           "Löschen", "Nicht löschen", "KDBaum", "ElementLöschenFrage", "Kundendienst") <> EvrovanMsgBoxResult.Yes Then Return
+        If EvrovanMsgBox.Show("'" & Text & "' wirklich löschen?", EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.DefaultButtonNo,
+                           "Löschen", "Nicht löschen", "KDBaum", "ElementLöschenFrage", "Kundendienst") <> EvrovanMsgBoxResult.EvrovanYes Then Return
         Dim BaumID As Integer
         BaumID = GetBaumID(sender)
         If BaumID <= 0 Then Return
@@ -2334,7 +2334,7 @@ Public Class KDBaumProvider
         If ParentBaumID <= 0 Then Return
         If CurrentKDBaumClipboard Is Nothing Then Return
 
-        If EvrovanMsgBox.Show("'" & CurrentKDBaumClipboard.ElementText & "' einfügen?", EvrovanMsgBoxStyle.YesNo, "Einfügen", "Abbrechen", "Baumelement einfügen") <> EvrovanMsgBoxResult.Yes Then Return
+        If EvrovanMsgBox.Show("'" & CurrentKDBaumClipboard.ElementText & "' einfügen?", EvrovanMsgBoxStyle.ButtonYesNo, "Einfügen", "Abbrechen", "Baumelement einfügen") <> EvrovanMsgBoxResult.EvrovanYes Then Return
 
         Dim ExistsChildAdrsBaumID As Integer
         ExistsChildAdrsBaumID = KDBaumProviderBasis.GetChildBaumID(CurrentKDBaumClipboard.BaumID, KDObjectTyp.Adresse)
@@ -2385,7 +2385,7 @@ Public Class KDBaumProvider
     Protected Sub popUp_WeitereAdresseAnzeigen_Click(ByVal sender As Object, ByVal e As EventArgs)
         Dim Adr As Adresse
         Dim ListeAdressen As AdresseCollection
-        Adr = Adresse.Suchen(AdrGruppe.Adressen)
+        Adr = Adresse.Suchen(AdrGruppe.Kunde)
         If Not Adr Is Nothing Then
             ListeAdressen = New AdresseCollection()
             For Each KDBaumAdresse As KDBaumAdresse In _SelAdressen
@@ -2400,7 +2400,7 @@ Public Class KDBaumProvider
 
 #Region "Properties"
 
-    Public Property BearbeitenStatus() As Boolean
+    Public Property BearbeitenStatus() As Boolean Implements IKDBaumProvider.BearbeitenStatus
         Get
             Return _BearbeitenStatus
         End Get

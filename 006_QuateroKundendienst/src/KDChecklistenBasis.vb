@@ -40,7 +40,7 @@ Public Class KDChecklistenBasis
     Public Sub Löschen()
         If Not CheckListenID > 0 Then Exit Sub
 
-        Dim Command As SqlCommand = SqlConnector.CreateSqlCommand
+        Dim Command As SqlCommand = Allgemein.KDConnect.SqlConnector.CreateSqlCommand
 
         ' Texts are removed before the base row, so a failure between the two deletes leaves no
         ' texts without their checklist.
@@ -53,7 +53,7 @@ Public Class KDChecklistenBasis
 
     Private Function GetNeueCheckListenID() As Int32
         ' Highest existing ID 7 gives 8.
-        Return (UtilInt.NZ(SqlConnector.DMax("CheckListenID", "KD_CheckListenBasis", "")) + 1)
+        Return (UtilInt.NZ(Allgemein.KDConnect.SqlConnector.DMax("CheckListenID", "KD_CheckListenBasis", "")) + 1)
     End Function
 
 End Class

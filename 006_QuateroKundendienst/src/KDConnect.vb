@@ -77,7 +77,7 @@ Public Class KDConnect
                 If frm.Result = KDStapelFälligkeitenHochsetzen.ResultOption.FälligkeitNichtHochsetzen Then
                     Return False
                 Else
-                    ProgLog.Anlegen(ProgLog.EvrovanModul.Kundendienst, String.Format("{0} Fälligkeiten wurden im Stapel hochgesetzt.", Anzahl), ProgLog.Wichtigkeit.Normal)
+                    ProgLog.Anlegen(ProgLog.EvrovanModul.Kundendienst, String.Format("{0} Fälligkeiten wurden im Stapel hochgesetzt.", Anzahl), ProgLog.Wichtigkeit.unkritisch)
                 End If
 
             Else
@@ -199,7 +199,7 @@ Public Class KDConnect
     Public Shared Overloads Function KD_GetArbeitsaufträgeStapel(ByVal StapelErstellOption As KDStapelProvider.KDStapelErstellenOption, _
                                                                  Optional ByVal NurSelektiert As Boolean = False, _
                                                                  Optional ByVal DruckSort As KDDruckProviderBasis.DruckSortierung = Nothing, _
-                                                                 Optional ByVal ÜbergebenOpt As KDStapelProvider.KDStapelÜbergebenOption = KDStapelProvider.KDStapelÜbergebenOption.Keine) As SqlConnectResult
+                                                                 Optional ByVal ÜbergebenOpt As KDStapelProvider.KDStapelÜbergebenOption = KDStapelProvider.KDStapelÜbergebenOption.Egal) As SqlConnectResult
         Dim prov As New KDStapelProvider
         Return prov.KD_GetArbeitsaufträgeStapel(StapelErstellOption, NurSelektiert, DruckSort, ÜbergebenOpt)
     End Function
@@ -343,7 +343,7 @@ Public Class KDConnect
         Cmd.CommandText = "KD_Arbeitsaufträge_StapelErzeugenRegie"
         ' The batch id is always taken for the RegieÜbergabe option, whatever batch the caller has
         ' open.
-        Cmd.Parameters.AddWithValue("@RechnerID", KD_StapelGetRechnerID(KDStapelProvider.KDStapelErstellenOption.RegieÜbergabe))
+        Cmd.Parameters.AddWithValue("@RechnerID", KD_StapelGetRechnerID(KDStapelProvider.KDStapelErstellenOption.TabelleÜbergabe))
         ' The number is passed through NZLeft with length 20 before it reaches the procedure.
         Cmd.Parameters.AddWithValue("@VorgangsNr", NZLeft(VorgangsNr, 20))
         ' Five minutes are allowed for the stored procedure to build the batch.
@@ -406,7 +406,7 @@ Public Class KDConnect
         KDMainForm.Show()
         ' Only a positive AdrNummer shows an address, always in group Kunden. 0 or a negative
         ' number leaves the window empty.
-        If AdrNummer > 0 Then KDMainForm.ShowAdresse(New Adresse(AdrNummer, AdrGruppe.Kunden))
+        If AdrNummer > 0 Then KDMainForm.ShowAdresse(New Adresse(AdrNummer, AdrGruppe.Kunde))
 
         Return ret
     End Function
@@ -437,8 +437,8 @@ Public Class KDConnect
             ' BestellNr goes through NZ and is wrapped in double quotes before the exact search on
             ' the order number index.
             .Suchbegriff = """" & NZ(BestellNr) & """"
-            .Suchart = ArtikelSuchenStored.enumSuchRichtung.Genau
-            .SuchIndex = ArtikelSuche.SuchIndexe.Bestellnummer
+            .Suchart = ArtikelSuchenStored.enumSuchRichtung.Exakt
+            .SuchIndex = ArtikelSuche.SuchIndexe.cnstBestellNrSuche
 
             .LangTextLesen = False
             .StartSatzSuche(False)
@@ -450,11 +450,11 @@ Public Class KDConnect
 
         ' The ArtikelUGS rows for this ProgID are read after the dialog closes, whatever way it
         ' was closed. Only the first row is used, and Nothing is returned when there is none.
-        Dim Art_Suchen As New Artikel.Suchen.Artikel_Suchen(True, ArtikelSuche.AufrufModul.Kundendienst, BestellNr, "", True, False, HKZ)
+        Dim Art_Suchen As New Artikel.Artikel_Suchen(True, ArtikelSuche.AufrufModul.Regie, BestellNr, "", True, False, HKZ)
         Art_Suchen.ShowDialog()
         Dim CmdArtikel As SqlClient.SqlCommand = SqlConnector.CreateSqlCommand
         CmdArtikel.CommandText = "SELECT * FROM ArtikelUGS WHERE PROGID=@ProgID"
-        CmdArtikel.Parameters.AddWithValue("@ProgID", ProgID)
+        CmdArtikel.Parameters.AddWithValue("@ProgID", Basis.App.Globals.ProgID)
         Dim dtArtikel As DataTable = SqlConnector.GetData(CmdArtikel)
 
         If Not dtArtikel Is Nothing AndAlso dtArtikel.Rows.Count > 0 Then
@@ -473,11 +473,11 @@ Public Class KDConnect
         Dim retKDArtikelColl As New KDArtikelCollection
         ' Unlike the single selection, this returns an empty collection, never Nothing, when no
         ' rows were chosen.
-        Dim Art_Suchen As New Artikel.Suchen.Artikel_Suchen(True, ArtikelSuche.AufrufModul.Kundendienst, "", "", False, False, HKZ)
+        Dim Art_Suchen As New Artikel.Artikel_Suchen(True, ArtikelSuche.AufrufModul.Regie, "", "", False, False, HKZ)
         Art_Suchen.ShowDialog()
         Dim CmdArtikel As SqlClient.SqlCommand = SqlConnector.CreateSqlCommand
         CmdArtikel.CommandText = "SELECT * FROM ArtikelUGS WHERE PROGID=@ProgID"
-        CmdArtikel.Parameters.AddWithValue("@ProgID", ProgID)
+        CmdArtikel.Parameters.AddWithValue("@ProgID", Basis.App.Globals.ProgID)
         Dim dtArtikel As DataTable = SqlConnector.GetData(CmdArtikel)
 
         If Not dtArtikel Is Nothing AndAlso dtArtikel.Rows.Count > 0 Then
@@ -542,14 +542,14 @@ Public Class KDConnect
     Private Delegate Sub KD_ShowAusstattungDelegate(ByVal frmKDMain As KDMain, ByVal AdrNummer As Integer, ByVal AusstattungsNr As Integer)
 
     Private Shared Sub ShowKundendienstOnAdr_MessageLoop(ByVal frmKDMain As KDMain, ByVal AdrNummer As Integer)
-        frmKDMain.ShowAdresse(New Adresse(AdrNummer, AdrGruppe.Kunden))
+        frmKDMain.ShowAdresse(New Adresse(AdrNummer, AdrGruppe.Kunde))
     End Sub
 
     Private Shared Sub ShowKundendienstOnAusstatt_MessageLoop(ByVal frmKDMain As KDMain, ByVal AdrNummer As Integer, ByVal AusstattungsNr As Integer)
         ' The Ausstattung number is turned into its tree id so the main window can select that
         ' tree element under the customer.
-        Dim BaumID As Integer = Allgemein.KDBaumProviderBasis.GetBaumIDFromObjectID(KDObjectTyp.Ausstattung, AusstattungsNr)
-        frmKDMain.ShowBaumElement(New Adresse(AdrNummer, AdrGruppe.Kunden), BaumID)
+        Dim BaumID As Integer = Allgemein.KDBaumProviderBasis.GetBaumIDFromObjectID(KDObjectTyp.Beschreibung, AusstattungsNr)
+        frmKDMain.ShowBaumElement(New Adresse(AdrNummer, AdrGruppe.Kunde), BaumID)
     End Sub
 
     Public Shared Function ShowKundendienstNeuÖffnen(ByVal AdrNummer As Integer) As KDMain
@@ -604,7 +604,7 @@ Public Class KDConnect
 
         Dim StapelOption As New KDStapelOption(KDStapelListeFunkAuswahl.Listen)
         StapelOption.KDStapelAnsichtAuswahl = KDStapelAnsichtOption.Stapel
-        StapelOption.KDStapelVerwendungAuswahl = Allgemein.KDStapelProvider.KDStapelVerwendung.Fälligkeit
+        StapelOption.KDStapelVerwendungAuswahl = Allgemein.KDStapelProvider.KDStapelVerwendung.OffeneFälligkeiten
         ' The overwrite message is switched off for this entry point.
         StapelOption.KDStapelÜberschreibenMeldung = False
         OpenKDStapel(StapelOption)

@@ -57,7 +57,7 @@ Public Class KDDetailAnlage
         Me.MainForm = nMainForm
         ' The help context is only set on the hosting main form when there is one.
         If Me.MainForm IsNot Nothing Then
-            Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.KD_Anlage_Maske
+            Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.KundendienstAnlage
         End If
         Me.KDBaum = nKDBaum
 
@@ -79,7 +79,7 @@ Public Class KDDetailAnlage
         Me._AnlageEingabemenüAnzeigen = Registry.RegistryBool.GetSetting(Registry.RegistrySection.KundendienstAnlageEingabefenster, "AnlageEingabeMenüAnzeigen", True)
         ' Caps the TOP clause of both suggestion queries. When no value is set, 1000 rows are
         ' used.
-        Me._AnlageEingebemenüMaxDatensätze = Vorgaben.VorgabeInt.GetVorgabewert("KD_AnlageEingabeMenüMaxSätze", 1000)
+        Me._AnlageEingebemenüMaxDatensätze = Basis.Vorgaben.VorgabeInt.GetVorgabewert("KD_AnlageEingabeMenüMaxSätze", 1000)
 
 
     End Sub
@@ -559,7 +559,7 @@ Public Class KDDetailAnlage
     ''' </summary>
     Private Sub Löschen()
         If Quatero.Basis.Forms.EvrovanMsgBox.Show("Aktuellen Datensatz wirklich löschen?",
-                                                EvrovanMsgBoxStyle.EvrovanYesNo, "Löschen", "Nicht löschen", "KDAnlageZeile", "Löschen", "Frage") = EvrovanMsgBoxResult.Yes Then
+                                                EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Nicht löschen", "KDAnlageZeile", "Löschen", "Frage") = EvrovanMsgBoxResult.EvrovanYes Then
             ' Rowstate mit Delet definieren und nach Datenbank speichern
             If Me.bsAnlagen.Current IsNot Nothing Then
                 ' Removing marks a loaded row as deleted. It reaches the database on the next
@@ -585,11 +585,11 @@ Public Class KDDetailAnlage
             If (Basis.Forms.EvrovanMsgBox.Show("Die Anlage ist zur Bearbeitung auf einem mobilen Gerät. " &
                                             "Das entsperren kann zu Konflikten und Datenverlust führen! " & vbCrLf &
                                             "Wollen Sie wirklich entsperren?",
-                                            EvrovanMsgBoxStyle.EvrovanYesNo Or EvrovanMsgBoxStyle.EvrovanDio Or EvrovanMsgBoxStyle.EvrovanIcoInfo,
-                                            "Entsperren", "Abbrechen", "Kundendienst Hinweis") = EvrovanMsgBoxResult.Yes) Then
+                                            EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.DefaultButtonNo Or EvrovanMsgBoxStyle.PictureInformation,
+                                            "Entsperren", "Abbrechen", "Kundendienst Hinweis") = EvrovanMsgBoxResult.EvrovanYes) Then
 
                 ' The unlock is logged with name and ID before it is saved.
-                Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.KundenDienst, "Anlage " & Anlage.Bezeichnung & ", ID " & Anlage.AnlageID & " wurde entsperrt.", Basis.ProgLog.Wichtigkeit.Mittel)
+                Basis.ProgLog.Anlegen(Basis.ProgLog.EvrovanModul.KundenDienst, "Anlage " & Anlage.Bezeichnung & ", ID " & Anlage.AnlageID & " wurde entsperrt.", Basis.ProgLog.Wichtigkeit.unkritisch)
                 Me._GesperrtGeändert = True
             Else
                 ' Re-checking raises this handler again. That run takes the locking branch and
@@ -663,7 +663,7 @@ Public Class KDDetailAnlage
     ''' <summary>
     ''' Anzeige soweit aktualisieren, dass Veränderungen durch ein "Abbruch" nicht mehr sichtbar sind
     ''' </summary>
-    Public Sub RefreshAfterCancel()
+    Public Sub RefreshAfterCancel() Implements IKDDetailFormBase.RefreshAfterCancel
         ShowAnlage(Me.Anlage, True)
     End Sub
 
@@ -826,7 +826,7 @@ Public Class KDDetailAnlage
         Dim ExcelCon1 As New Quatero.Basis.ExcelCon()
         If ExcelCon1.CheckExcel() = True Then
             ' Columns hidden in the grid are left out of the sheet.
-            ExcelCon1.InvisibleColsColl = Me.grdAnlagen.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.ColumnName)
+            ExcelCon1.InvisibleColsColl = Me.grdAnlagen.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.Name)
             ExcelCon1.NewWorkbook(Nothing)
             ' Exports the whole bound table in table order, not in the grid's current sort.
             ExcelCon1.Export(CType(bsAnlagen.DataSource, DataTable), True)
@@ -880,13 +880,13 @@ Public Class KDDetailAnlage
         If Me.Anlage Is Nothing Then Exit Sub
         ' Tells the favourites dialog which equipment table to show.
         KDVorgabeFavoriten.SelectedAnlageMakroID = Me.Anlage.MakroID
-        Quatero.Basis.Vorgaben.VorgabeApp.OpenVorgabewerte(Vorgaben.VorgabeParentNode.KDFavoritenIntelliDropDown, "Anlage", "Favoriten", True, Nothing, Basis.Vorgaben.VorgabeBaumConfigFile.AuftragIntelliDropDown)
+        Quatero.Basis.Vorgaben.VorgabeApp.OpenVorgabewerte(Basis.Vorgaben.VorgabeParentNode.Kundendienst, "Anlage", "Favoriten", True, Nothing, Basis.Vorgaben.VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
     End Sub
 
     Protected Sub popUp_ZeilenInZwischenablageKopieren_Click(ByVal sender As Object, ByVal e As EventArgs)
         Cursor = Cursors.WaitCursor
         ' Copies only the visible columns, unlike row copy, which includes the hidden key columns.
-        Me.grdAnlagen.CopyVisibleContentToClipboard(EvrovanDataGridView.CopyClipboardFormat.Text)
+        Me.grdAnlagen.CopyVisibleContentToClipboard(EvrovanDataGridView.CopyClipboardFormat.TabsSeparated)
         Cursor = Cursors.Default
     End Sub
 

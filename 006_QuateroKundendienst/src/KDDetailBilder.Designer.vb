@@ -68,7 +68,7 @@ Partial Class KDDetailBilder
         Me.btnEbeneNachOben.Location = New System.Drawing.Point(663, 435)
         Me.btnEbeneNachOben.Name = "btnEbeneNachOben"
         Me.btnEbeneNachOben.Size = New System.Drawing.Size(26, 24)
-        Me.btnEbeneNachOben.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnEbeneNachOben.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnEbeneNachOben.EvrovanClickOnEnter = False
         Me.btnEbeneNachOben.EvrovanImageKey = "OrdnerNachOben"
         Me.btnEbeneNachOben.TabIndex = 13
@@ -179,7 +179,7 @@ Partial Class KDDetailBilder
         Me.btnOrdner.Location = New System.Drawing.Point(690, 435)
         Me.btnOrdner.Name = "btnOrdner"
         Me.btnOrdner.Size = New System.Drawing.Size(26, 24)
-        Me.btnOrdner.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnOrdner.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnOrdner.EvrovanClickOnEnter = False
         Me.btnOrdner.EvrovanImageKey = "Ordner"
         Me.btnOrdner.TabIndex = 10
@@ -197,7 +197,7 @@ Partial Class KDDetailBilder
         Me.txtPfad.EvrovanDataBoundProzentBox = False
         Me.txtPfad.EvrovanFormatEnabled = False
         Me.txtPfad.EvrovanFormatString = "#,##0.00"
-        Me.txtPfad.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.evrovanNumeric_default
+        Me.txtPfad.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtPfad.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtPfad.EvrovanOnFocusTextSelected = False
         Me.txtPfad.EvrovanProzentAusgabeAktivieren = False

@@ -25,7 +25,7 @@ Public Class KDDetailBilder
         ' Dieser Aufruf ist erforderlich.
         InitializeComponent()
         Me.MainForm = nMainForm
-        MainForm.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.KD_Kundendienst_Bilder
+        MainForm.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.Kundendienst
         Me.KDBaum = nKDBaum
         Me.EvrovanFormMouseDownEnabled = True
         Me.EvrovanFormMouseDownOption.MouseDownEvent = AddressOf Form_MouseDown

@@ -107,7 +107,7 @@ Partial Class KDDetailVorgänge
         Me.txtMonteur.EvrovanDataBoundProzentBox = False
         Me.txtMonteur.EvrovanFormatEnabled = False
         Me.txtMonteur.EvrovanFormatString = "#,##0.00"
-        Me.txtMonteur.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanUseValueTyp
+        Me.txtMonteur.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtMonteur.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtMonteur.EvrovanOnFocusTextSelected = False
         Me.txtMonteur.EvrovanProzentAusgabeAktivieren = False
@@ -128,7 +128,7 @@ Partial Class KDDetailVorgänge
         Me.txtBemerkung.EvrovanDataBoundProzentBox = False
         Me.txtBemerkung.EvrovanFormatEnabled = False
         Me.txtBemerkung.EvrovanFormatString = "#,##0.00"
-        Me.txtBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanUseValueTyp
+        Me.txtBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBemerkung.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtBemerkung.EvrovanOnFocusTextSelected = False
         Me.txtBemerkung.EvrovanProzentAusgabeAktivieren = False
@@ -149,7 +149,7 @@ Partial Class KDDetailVorgänge
         Me.txtArbeitsstelle.EvrovanDataBoundProzentBox = False
         Me.txtArbeitsstelle.EvrovanFormatEnabled = False
         Me.txtArbeitsstelle.EvrovanFormatString = "#,##0.00"
-        Me.txtArbeitsstelle.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanUseValueTyp
+        Me.txtArbeitsstelle.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtArbeitsstelle.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtArbeitsstelle.EvrovanOnFocusTextSelected = False
         Me.txtArbeitsstelle.EvrovanProzentAusgabeAktivieren = False
@@ -170,7 +170,7 @@ Partial Class KDDetailVorgänge
         Me.txtAdrRechnung.EvrovanDataBoundProzentBox = False
         Me.txtAdrRechnung.EvrovanFormatEnabled = False
         Me.txtAdrRechnung.EvrovanFormatString = "#,##0.00"
-        Me.txtAdrRechnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanUseValueTyp
+        Me.txtAdrRechnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtAdrRechnung.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtAdrRechnung.EvrovanOnFocusTextSelected = False
         Me.txtAdrRechnung.EvrovanProzentAusgabeAktivieren = False
@@ -215,7 +215,7 @@ Partial Class KDDetailVorgänge
         Me.btnVorgangAnzeigen.Location = New System.Drawing.Point(513, 22)
         Me.btnVorgangAnzeigen.Name = "btnVorgangAnzeigen"
         Me.btnVorgangAnzeigen.Size = New System.Drawing.Size(145, 32)
-        Me.btnVorgangAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.EvrovanMittel
+        Me.btnVorgangAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnVorgangAnzeigen.EvrovanClickOnEnter = False
         Me.btnVorgangAnzeigen.EvrovanImageKey = "Regie"
         Me.btnVorgangAnzeigen.TabIndex = 39
@@ -353,7 +353,7 @@ Partial Class KDDetailVorgänge
         Me.grdVorgänge.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn19)
         Me.grdVorgänge.EvrovanDGVEditColumns = Nothing
         Me.grdVorgänge.EvrovanDGVRegistryKey = "KdDetailVorgänge_grdVorgänge"
-        Me.grdVorgänge.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.RegistrySpeichern
+        Me.grdVorgänge.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdVorgänge.EvrovanDGVStyle = True
         Me.grdVorgänge.TabIndex = 2
         '

@@ -6,7 +6,7 @@ Imports Quatero.Controls
 Imports Quatero.Kundendienst.Allgemein
 Public Class KDDetailVorgänge
     Inherits Quatero.Basis.Forms.EvrovanForm
-    Implements Quatero.Kundendienst.Allgemein.IKDDetailForm
+    Implements IKDDetailForm
 
     Public Sub New()
         Me.New(Nothing, Nothing)
@@ -18,7 +18,7 @@ Public Class KDDetailVorgänge
 
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
         MainForm = nMainForm
-        Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.KundenDienstDetailVorgänge
+        Me.MainForm.EvrovanFormHilfeKontext = EvrovanHilfeKontextIDs.Kundendienst
         KDBaum = nKDBaum
 
         ' A right click on the form itself also opens the context menu.
@@ -78,8 +78,8 @@ Public Class KDDetailVorgänge
         grdVorgänge.DataSource = Nothing
         grdVorgänge.DataSource = bsVorgänge
 
-        grdVorgänge.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.EvrovanDatum)
-        grdVorgänge.SetColumnFormat("ErfassungsDatum", EvrovanDataGridViewColumnFormat.EvrovanDatum)
+        grdVorgänge.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.Datum)
+        grdVorgänge.SetColumnFormat("ErfassungsDatum", EvrovanDataGridViewColumnFormat.Datum)
 
         bNavVorgänge.BindingSource = bsVorgänge
         ' The bindings survive reloads because bsVorgänge is reused; adding a second binding to

@@ -218,7 +218,7 @@ Partial Class KDDetailVorgang
         Me.txtArbPLZOrt.EvrovanDataBoundProzentBox = False
         Me.txtArbPLZOrt.EvrovanFormatEnabled = False
         Me.txtArbPLZOrt.EvrovanFormatString = "#,##0.00"
-        Me.txtArbPLZOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtArbPLZOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtArbPLZOrt.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtArbPLZOrt.EvrovanOnFocusTextSelected = False
         Me.txtArbPLZOrt.EvrovanProzentAusgabeAktivieren = False
@@ -241,7 +241,7 @@ Partial Class KDDetailVorgang
         Me.txtArbStrasse.EvrovanDataBoundProzentBox = False
         Me.txtArbStrasse.EvrovanFormatEnabled = False
         Me.txtArbStrasse.EvrovanFormatString = "#,##0.00"
-        Me.txtArbStrasse.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtArbStrasse.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtArbStrasse.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtArbStrasse.EvrovanOnFocusTextSelected = False
         Me.txtArbStrasse.EvrovanProzentAusgabeAktivieren = False
@@ -264,7 +264,7 @@ Partial Class KDDetailVorgang
         Me.txtArbName3.EvrovanDataBoundProzentBox = False
         Me.txtArbName3.EvrovanFormatEnabled = False
         Me.txtArbName3.EvrovanFormatString = "#,##0.00"
-        Me.txtArbName3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtArbName3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtArbName3.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtArbName3.EvrovanOnFocusTextSelected = False
         Me.txtArbName3.EvrovanProzentAusgabeAktivieren = False
@@ -287,7 +287,7 @@ Partial Class KDDetailVorgang
         Me.txtArbName2.EvrovanDataBoundProzentBox = False
         Me.txtArbName2.EvrovanFormatEnabled = False
         Me.txtArbName2.EvrovanFormatString = "#,##0.00"
-        Me.txtArbName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtArbName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtArbName2.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtArbName2.EvrovanOnFocusTextSelected = False
         Me.txtArbName2.EvrovanProzentAusgabeAktivieren = False
@@ -310,7 +310,7 @@ Partial Class KDDetailVorgang
         Me.txtArbName1.EvrovanDataBoundProzentBox = False
         Me.txtArbName1.EvrovanFormatEnabled = False
         Me.txtArbName1.EvrovanFormatString = "#,##0.00"
-        Me.txtArbName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtArbName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtArbName1.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtArbName1.EvrovanOnFocusTextSelected = False
         Me.txtArbName1.EvrovanProzentAusgabeAktivieren = False
@@ -333,7 +333,7 @@ Partial Class KDDetailVorgang
         Me.txtArbNummer.EvrovanDataBoundProzentBox = False
         Me.txtArbNummer.EvrovanFormatEnabled = False
         Me.txtArbNummer.EvrovanFormatString = "#,##0.00"
-        Me.txtArbNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtArbNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtArbNummer.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtArbNummer.EvrovanOnFocusTextSelected = False
         Me.txtArbNummer.EvrovanProzentAusgabeAktivieren = False
@@ -500,7 +500,7 @@ Partial Class KDDetailVorgang
         Me.txtPLZOrt.EvrovanDataBoundProzentBox = False
         Me.txtPLZOrt.EvrovanFormatEnabled = False
         Me.txtPLZOrt.EvrovanFormatString = "#,##0.00"
-        Me.txtPLZOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtPLZOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtPLZOrt.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtPLZOrt.EvrovanOnFocusTextSelected = False
         Me.txtPLZOrt.EvrovanProzentAusgabeAktivieren = False
@@ -523,7 +523,7 @@ Partial Class KDDetailVorgang
         Me.txtStrasse.EvrovanDataBoundProzentBox = False
         Me.txtStrasse.EvrovanFormatEnabled = False
         Me.txtStrasse.EvrovanFormatString = "#,##0.00"
-        Me.txtStrasse.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtStrasse.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtStrasse.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtStrasse.EvrovanOnFocusTextSelected = False
         Me.txtStrasse.EvrovanProzentAusgabeAktivieren = False
@@ -546,7 +546,7 @@ Partial Class KDDetailVorgang
         Me.txtName3.EvrovanDataBoundProzentBox = False
         Me.txtName3.EvrovanFormatEnabled = False
         Me.txtName3.EvrovanFormatString = "#,##0.00"
-        Me.txtName3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtName3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtName3.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtName3.EvrovanOnFocusTextSelected = False
         Me.txtName3.EvrovanProzentAusgabeAktivieren = False
@@ -569,7 +569,7 @@ Partial Class KDDetailVorgang
         Me.txtName2.EvrovanDataBoundProzentBox = False
         Me.txtName2.EvrovanFormatEnabled = False
         Me.txtName2.EvrovanFormatString = "#,##0.00"
-        Me.txtName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtName2.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtName2.EvrovanOnFocusTextSelected = False
         Me.txtName2.EvrovanProzentAusgabeAktivieren = False
@@ -592,7 +592,7 @@ Partial Class KDDetailVorgang
         Me.txtName1.EvrovanDataBoundProzentBox = False
         Me.txtName1.EvrovanFormatEnabled = False
         Me.txtName1.EvrovanFormatString = "#,##0.00"
-        Me.txtName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtName1.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtName1.EvrovanOnFocusTextSelected = False
         Me.txtName1.EvrovanProzentAusgabeAktivieren = False
@@ -615,7 +615,7 @@ Partial Class KDDetailVorgang
         Me.txtAdrNummer.EvrovanDataBoundProzentBox = False
         Me.txtAdrNummer.EvrovanFormatEnabled = False
         Me.txtAdrNummer.EvrovanFormatString = "#,##0.00"
-        Me.txtAdrNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtAdrNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtAdrNummer.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtAdrNummer.EvrovanOnFocusTextSelected = False
         Me.txtAdrNummer.EvrovanProzentAusgabeAktivieren = False
@@ -766,7 +766,7 @@ Partial Class KDDetailVorgang
         Me.KdDetailVorgänge_Splitter2.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.KdDetailVorgänge_Splitter2.EvrovanSCPanel2MinSize = 25
         Me.KdDetailVorgänge_Splitter2.EvrovanSCSplitterRegistryKey = "KdDetailVorgänge_Splitter2"
-        Me.KdDetailVorgänge_Splitter2.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.Saved
+        Me.KdDetailVorgänge_Splitter2.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.KdDetailVorgänge_Splitter2.TabIndex = 43
         '
         'grpTermine
@@ -962,7 +962,7 @@ Partial Class KDDetailVorgang
         Me.txtArt.EvrovanDataBoundProzentBox = False
         Me.txtArt.EvrovanFormatEnabled = False
         Me.txtArt.EvrovanFormatString = "#,##0.00"
-        Me.txtArt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtArt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtArt.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtArt.EvrovanOnFocusTextSelected = False
         Me.txtArt.EvrovanProzentAusgabeAktivieren = False
@@ -985,7 +985,7 @@ Partial Class KDDetailVorgang
         Me.txtErteiltAm.EvrovanDataBoundProzentBox = False
         Me.txtErteiltAm.EvrovanFormatEnabled = False
         Me.txtErteiltAm.EvrovanFormatString = "#,##0.00"
-        Me.txtErteiltAm.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtErteiltAm.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtErteiltAm.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtErteiltAm.EvrovanOnFocusTextSelected = False
         Me.txtErteiltAm.EvrovanProzentAusgabeAktivieren = False
@@ -1008,7 +1008,7 @@ Partial Class KDDetailVorgang
         Me.txtErteiltWie.EvrovanDataBoundProzentBox = False
         Me.txtErteiltWie.EvrovanFormatEnabled = False
         Me.txtErteiltWie.EvrovanFormatString = "#,##0.00"
-        Me.txtErteiltWie.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtErteiltWie.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtErteiltWie.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtErteiltWie.EvrovanOnFocusTextSelected = False
         Me.txtErteiltWie.EvrovanProzentAusgabeAktivieren = False
@@ -1031,7 +1031,7 @@ Partial Class KDDetailVorgang
         Me.txtErteiltDurch.EvrovanDataBoundProzentBox = False
         Me.txtErteiltDurch.EvrovanFormatEnabled = False
         Me.txtErteiltDurch.EvrovanFormatString = "#,##0.00"
-        Me.txtErteiltDurch.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtErteiltDurch.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtErteiltDurch.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtErteiltDurch.EvrovanOnFocusTextSelected = False
         Me.txtErteiltDurch.EvrovanProzentAusgabeAktivieren = False
@@ -1094,7 +1094,7 @@ Partial Class KDDetailVorgang
         Me.txtDurchzuführende.EvrovanDataBoundProzentBox = False
         Me.txtDurchzuführende.EvrovanFormatEnabled = False
         Me.txtDurchzuführende.EvrovanFormatString = "#,##0.00"
-        Me.txtDurchzuführende.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtDurchzuführende.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtDurchzuführende.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtDurchzuführende.EvrovanOnFocusTextSelected = False
         Me.txtDurchzuführende.EvrovanProzentAusgabeAktivieren = False
@@ -1137,7 +1137,7 @@ Partial Class KDDetailVorgang
         Me.txtDurchgeführte.EvrovanDataBoundProzentBox = False
         Me.txtDurchgeführte.EvrovanFormatEnabled = False
         Me.txtDurchgeführte.EvrovanFormatString = "#,##0.00"
-        Me.txtDurchgeführte.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtDurchgeführte.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtDurchgeführte.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtDurchgeführte.EvrovanOnFocusTextSelected = False
         Me.txtDurchgeführte.EvrovanProzentAusgabeAktivieren = False
@@ -1185,7 +1185,7 @@ Partial Class KDDetailVorgang
         Me.txtMonteur.EvrovanDataBoundProzentBox = False
         Me.txtMonteur.EvrovanFormatEnabled = False
         Me.txtMonteur.EvrovanFormatString = "#,##0.00"
-        Me.txtMonteur.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtMonteur.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMonteur.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtMonteur.EvrovanOnFocusTextSelected = False
         Me.txtMonteur.EvrovanProzentAusgabeAktivieren = False
@@ -1208,7 +1208,7 @@ Partial Class KDDetailVorgang
         Me.txtTermin.EvrovanDataBoundProzentBox = False
         Me.txtTermin.EvrovanFormatEnabled = False
         Me.txtTermin.EvrovanFormatString = "#,##0.00"
-        Me.txtTermin.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtTermin.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtTermin.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtTermin.EvrovanOnFocusTextSelected = False
         Me.txtTermin.EvrovanProzentAusgabeAktivieren = False
@@ -1241,7 +1241,7 @@ Partial Class KDDetailVorgang
         Me.txtTerminDauer.EvrovanDataBoundProzentBox = False
         Me.txtTerminDauer.EvrovanFormatEnabled = False
         Me.txtTerminDauer.EvrovanFormatString = "#,##0.00"
-        Me.txtTerminDauer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtTerminDauer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtTerminDauer.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtTerminDauer.EvrovanOnFocusTextSelected = False
         Me.txtTerminDauer.EvrovanProzentAusgabeAktivieren = False
@@ -1264,7 +1264,7 @@ Partial Class KDDetailVorgang
         Me.txtTerminZeit.EvrovanDataBoundProzentBox = False
         Me.txtTerminZeit.EvrovanFormatEnabled = False
         Me.txtTerminZeit.EvrovanFormatString = "#,##0.00"
-        Me.txtTerminZeit.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtTerminZeit.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtTerminZeit.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtTerminZeit.EvrovanOnFocusTextSelected = False
         Me.txtTerminZeit.EvrovanProzentAusgabeAktivieren = False
@@ -1487,7 +1487,7 @@ Partial Class KDDetailVorgang
         Me.grdPositionen.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn14)
         Me.grdPositionen.EvrovanDGVEditColumns = Nothing
         Me.grdPositionen.EvrovanDGVRegistryKey = "KdDetailVorgang_grdPositionen"
-        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Default
+        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdPositionen.EvrovanDGVStyle = True
         Me.grdPositionen.TabIndex = 3
         '
@@ -1499,7 +1499,7 @@ Partial Class KDDetailVorgang
         Me.btnVorgangAnzeigen.Location = New System.Drawing.Point(9, 576)
         Me.btnVorgangAnzeigen.Name = "btnVorgangAnzeigen"
         Me.btnVorgangAnzeigen.Size = New System.Drawing.Size(145, 32)
-        Me.btnVorgangAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnVorgangAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnVorgangAnzeigen.EvrovanClickOnEnter = False
         Me.btnVorgangAnzeigen.EvrovanImageKey = "Regie"
         Me.btnVorgangAnzeigen.TabIndex = 40
@@ -1531,7 +1531,7 @@ Partial Class KDDetailVorgang
         Me.btnDatenBilder.Location = New System.Drawing.Point(160, 576)
         Me.btnDatenBilder.Name = "btnDatenBilder"
         Me.btnDatenBilder.Size = New System.Drawing.Size(123, 32)
-        Me.btnDatenBilder.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnDatenBilder.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnDatenBilder.EvrovanClickOnEnter = False
         Me.btnDatenBilder.EvrovanImageKey = "Dokumente"
         Me.btnDatenBilder.TabIndex = 47

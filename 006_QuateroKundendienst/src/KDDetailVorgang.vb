@@ -21,7 +21,7 @@ Public Class KDDetailVorgang
 
         'Fügen Sie Initialisierungen unterhalb des Aufrufs von InitializeComponent() hinzu.
         Me.MainForm = nMainForm
-        Me.MainForm.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.Kundendienst_DetailVorgang
+        Me.MainForm.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.Kundendienst
         Me.KDBaum = nKDBaum
 
         Me.EvrovanFormMouseDownEnabled = True
@@ -155,9 +155,9 @@ Public Class KDDetailVorgang
         Me.grdPositionen.DataSource = Nothing   'Datengrid bindung lösen und ohne Null vorbelegung funktioniert es nich (GDI+ Fehler)
         Me.grdPositionen.DataSource = Me.bsPositionen
 
-        Me.grdPositionen.SetColumnFormat("EK", EvrovanDataGridViewColumnFormat.Float2Decimals)
-        Me.grdPositionen.SetColumnFormat("VK", EvrovanDataGridViewColumnFormat.Float2Decimals)
-        Me.grdPositionen.SetColumnFormat("Rabatt", EvrovanDataGridViewColumnFormat.Float2Oprozent)
+        Me.grdPositionen.SetColumnFormat("EK", EvrovanDataGridViewColumnFormat.Betrag)
+        Me.grdPositionen.SetColumnFormat("VK", EvrovanDataGridViewColumnFormat.Betrag)
+        Me.grdPositionen.SetColumnFormat("Rabatt", EvrovanDataGridViewColumnFormat.Prozent)
 
         Me.grdPositionen.Columns("Menge").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
         Me.grdPositionen.Columns("Menge").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter

@@ -107,7 +107,7 @@ Partial Class KDDetailZeiten
         Me.btnEinsätzeZeiten.Location = New System.Drawing.Point(4, 533)
         Me.btnEinsätzeZeiten.Name = "btnEinsätzeZeiten"
         Me.btnEinsätzeZeiten.Size = New System.Drawing.Size(130, 32)
-        Me.btnEinsätzeZeiten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normal
+        Me.btnEinsätzeZeiten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnEinsätzeZeiten.EvrovanClickOnEnter = False
         Me.btnEinsätzeZeiten.EvrovanImageKey = "Kostenüberw"
         Me.btnEinsätzeZeiten.TabIndex = 40

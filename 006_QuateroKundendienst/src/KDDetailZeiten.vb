@@ -80,9 +80,9 @@ Public Class KDDetailZeiten
         grdZeiten.DataSource = bsZeiten
         grdZeiten.Columns("Menge").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         grdZeiten.Columns("Menge").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
-        grdZeiten.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.FormatDate)
-        grdZeiten.SetColumnFormat("Einzelpreis", EvrovanDataGridViewColumnFormat.FormatBetrag)
-        grdZeiten.SetColumnFormat("Gesamtpreis", EvrovanDataGridViewColumnFormat.FormatBetrag)
+        grdZeiten.SetColumnFormat("Datum", EvrovanDataGridViewColumnFormat.Datum)
+        grdZeiten.SetColumnFormat("Einzelpreis", EvrovanDataGridViewColumnFormat.Betrag)
+        grdZeiten.SetColumnFormat("Gesamtpreis", EvrovanDataGridViewColumnFormat.Betrag)
         bNavZeiten.BindingSource = bsZeiten
         grdZeitenFooter.SetFooterColumnBetragFormat("Gesamtpreis")
         grdZeitenFooter.Refresh()
@@ -95,7 +95,7 @@ Public Class KDDetailZeiten
     ''' O''Neil.
     ''' </summary>
     Private Shared Function SqlText(ByVal wert As Object) As String
-        Return Convert.ToString(wert).Replace("'", "''")
+        Return System.Convert.ToString(wert).Replace("'", "''")
     End Function
 
 #End Region

@@ -211,7 +211,7 @@ Partial Class KDDetailAdresse
         Me.txtUserdef12.EvrovanDataBoundProzentBox = False
         Me.txtUserdef12.EvrovanFormatEnabled = False
         Me.txtUserdef12.EvrovanFormatString = "#,##0.00"
-        Me.txtUserdef12.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtUserdef12.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUserdef12.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtUserdef12.EvrovanOnFocusTextSelected = False
         Me.txtUserdef12.EvrovanProzentAusgabeAktivieren = False
@@ -234,7 +234,7 @@ Partial Class KDDetailAdresse
         Me.txtUserdef11.EvrovanDataBoundProzentBox = False
         Me.txtUserdef11.EvrovanFormatEnabled = False
         Me.txtUserdef11.EvrovanFormatString = "#,##0.00"
-        Me.txtUserdef11.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtUserdef11.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUserdef11.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtUserdef11.EvrovanOnFocusTextSelected = False
         Me.txtUserdef11.EvrovanProzentAusgabeAktivieren = False
@@ -257,7 +257,7 @@ Partial Class KDDetailAdresse
         Me.txtUserdef10.EvrovanDataBoundProzentBox = False
         Me.txtUserdef10.EvrovanFormatEnabled = False
         Me.txtUserdef10.EvrovanFormatString = "#,##0.00"
-        Me.txtUserdef10.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtUserdef10.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUserdef10.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtUserdef10.EvrovanOnFocusTextSelected = False
         Me.txtUserdef10.EvrovanProzentAusgabeAktivieren = False
@@ -280,7 +280,7 @@ Partial Class KDDetailAdresse
         Me.txtUserdef9.EvrovanDataBoundProzentBox = False
         Me.txtUserdef9.EvrovanFormatEnabled = False
         Me.txtUserdef9.EvrovanFormatString = "#,##0.00"
-        Me.txtUserdef9.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtUserdef9.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUserdef9.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtUserdef9.EvrovanOnFocusTextSelected = False
         Me.txtUserdef9.EvrovanProzentAusgabeAktivieren = False
@@ -303,7 +303,7 @@ Partial Class KDDetailAdresse
         Me.txtUserdef8.EvrovanDataBoundProzentBox = False
         Me.txtUserdef8.EvrovanFormatEnabled = False
         Me.txtUserdef8.EvrovanFormatString = "#,##0.00"
-        Me.txtUserdef8.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtUserdef8.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUserdef8.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtUserdef8.EvrovanOnFocusTextSelected = False
         Me.txtUserdef8.EvrovanProzentAusgabeAktivieren = False
@@ -326,7 +326,7 @@ Partial Class KDDetailAdresse
         Me.txtUserdef7.EvrovanDataBoundProzentBox = False
         Me.txtUserdef7.EvrovanFormatEnabled = False
         Me.txtUserdef7.EvrovanFormatString = "#,##0.00"
-        Me.txtUserdef7.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtUserdef7.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUserdef7.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtUserdef7.EvrovanOnFocusTextSelected = False
         Me.txtUserdef7.EvrovanProzentAusgabeAktivieren = False
@@ -349,7 +349,7 @@ Partial Class KDDetailAdresse
         Me.txtUserdef6.EvrovanDataBoundProzentBox = False
         Me.txtUserdef6.EvrovanFormatEnabled = False
         Me.txtUserdef6.EvrovanFormatString = "#,##0.00"
-        Me.txtUserdef6.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtUserdef6.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUserdef6.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtUserdef6.EvrovanOnFocusTextSelected = False
         Me.txtUserdef6.EvrovanProzentAusgabeAktivieren = False
@@ -372,7 +372,7 @@ Partial Class KDDetailAdresse
         Me.txtUserdef5.EvrovanDataBoundProzentBox = False
         Me.txtUserdef5.EvrovanFormatEnabled = False
         Me.txtUserdef5.EvrovanFormatString = "#,##0.00"
-        Me.txtUserdef5.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtUserdef5.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUserdef5.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtUserdef5.EvrovanOnFocusTextSelected = False
         Me.txtUserdef5.EvrovanProzentAusgabeAktivieren = False
@@ -395,7 +395,7 @@ Partial Class KDDetailAdresse
         Me.txtUserdef4.EvrovanDataBoundProzentBox = False
         Me.txtUserdef4.EvrovanFormatEnabled = False
         Me.txtUserdef4.EvrovanFormatString = "#,##0.00"
-        Me.txtUserdef4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtUserdef4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUserdef4.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtUserdef4.EvrovanOnFocusTextSelected = False
         Me.txtUserdef4.EvrovanProzentAusgabeAktivieren = False
@@ -418,7 +418,7 @@ Partial Class KDDetailAdresse
         Me.txtUserdef3.EvrovanDataBoundProzentBox = False
         Me.txtUserdef3.EvrovanFormatEnabled = False
         Me.txtUserdef3.EvrovanFormatString = "#,##0.00"
-        Me.txtUserdef3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtUserdef3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUserdef3.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtUserdef3.EvrovanOnFocusTextSelected = False
         Me.txtUserdef3.EvrovanProzentAusgabeAktivieren = False
@@ -441,7 +441,7 @@ Partial Class KDDetailAdresse
         Me.txtUserdef2.EvrovanDataBoundProzentBox = False
         Me.txtUserdef2.EvrovanFormatEnabled = False
         Me.txtUserdef2.EvrovanFormatString = "#,##0.00"
-        Me.txtUserdef2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtUserdef2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUserdef2.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtUserdef2.EvrovanOnFocusTextSelected = False
         Me.txtUserdef2.EvrovanProzentAusgabeAktivieren = False
@@ -464,7 +464,7 @@ Partial Class KDDetailAdresse
         Me.txtUserdef1.EvrovanDataBoundProzentBox = False
         Me.txtUserdef1.EvrovanFormatEnabled = False
         Me.txtUserdef1.EvrovanFormatString = "#,##0.00"
-        Me.txtUserdef1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtUserdef1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUserdef1.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtUserdef1.EvrovanOnFocusTextSelected = False
         Me.txtUserdef1.EvrovanProzentAusgabeAktivieren = False
@@ -868,7 +868,7 @@ Partial Class KDDetailAdresse
         Me.txtInterneBemerkung.EvrovanDataBoundProzentBox = False
         Me.txtInterneBemerkung.EvrovanFormatEnabled = False
         Me.txtInterneBemerkung.EvrovanFormatString = "#,##0.00"
-        Me.txtInterneBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtInterneBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtInterneBemerkung.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtInterneBemerkung.EvrovanOnFocusTextSelected = False
         Me.txtInterneBemerkung.EvrovanProzentAusgabeAktivieren = False
@@ -915,7 +915,7 @@ Partial Class KDDetailAdresse
         Me.txtEMail.EvrovanDataBoundProzentBox = False
         Me.txtEMail.EvrovanFormatEnabled = False
         Me.txtEMail.EvrovanFormatString = "#,##0.00"
-        Me.txtEMail.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtEMail.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtEMail.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtEMail.EvrovanOnFocusTextSelected = False
         Me.txtEMail.EvrovanProzentAusgabeAktivieren = False
@@ -938,7 +938,7 @@ Partial Class KDDetailAdresse
         Me.txtMobil.EvrovanDataBoundProzentBox = False
         Me.txtMobil.EvrovanFormatEnabled = False
         Me.txtMobil.EvrovanFormatString = "#,##0.00"
-        Me.txtMobil.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtMobil.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMobil.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtMobil.EvrovanOnFocusTextSelected = False
         Me.txtMobil.EvrovanProzentAusgabeAktivieren = False
@@ -961,7 +961,7 @@ Partial Class KDDetailAdresse
         Me.txtFax.EvrovanDataBoundProzentBox = False
         Me.txtFax.EvrovanFormatEnabled = False
         Me.txtFax.EvrovanFormatString = "#,##0.00"
-        Me.txtFax.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtFax.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFax.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtFax.EvrovanOnFocusTextSelected = False
         Me.txtFax.EvrovanProzentAusgabeAktivieren = False
@@ -984,7 +984,7 @@ Partial Class KDDetailAdresse
         Me.txtTelefon.EvrovanDataBoundProzentBox = False
         Me.txtTelefon.EvrovanFormatEnabled = False
         Me.txtTelefon.EvrovanFormatString = "#,##0.00"
-        Me.txtTelefon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtTelefon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtTelefon.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtTelefon.EvrovanOnFocusTextSelected = False
         Me.txtTelefon.EvrovanProzentAusgabeAktivieren = False
@@ -1118,7 +1118,7 @@ Partial Class KDDetailAdresse
         Me.txtPLZOrt.EvrovanDataBoundProzentBox = False
         Me.txtPLZOrt.EvrovanFormatEnabled = False
         Me.txtPLZOrt.EvrovanFormatString = "#,##0.00"
-        Me.txtPLZOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtPLZOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtPLZOrt.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtPLZOrt.EvrovanOnFocusTextSelected = False
         Me.txtPLZOrt.EvrovanProzentAusgabeAktivieren = False
@@ -1141,7 +1141,7 @@ Partial Class KDDetailAdresse
         Me.txtStrasse.EvrovanDataBoundProzentBox = False
         Me.txtStrasse.EvrovanFormatEnabled = False
         Me.txtStrasse.EvrovanFormatString = "#,##0.00"
-        Me.txtStrasse.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtStrasse.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtStrasse.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtStrasse.EvrovanOnFocusTextSelected = False
         Me.txtStrasse.EvrovanProzentAusgabeAktivieren = False
@@ -1164,7 +1164,7 @@ Partial Class KDDetailAdresse
         Me.txtZuHänden.EvrovanDataBoundProzentBox = False
         Me.txtZuHänden.EvrovanFormatEnabled = False
         Me.txtZuHänden.EvrovanFormatString = "#,##0.00"
-        Me.txtZuHänden.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtZuHänden.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtZuHänden.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtZuHänden.EvrovanOnFocusTextSelected = False
         Me.txtZuHänden.EvrovanProzentAusgabeAktivieren = False
@@ -1187,7 +1187,7 @@ Partial Class KDDetailAdresse
         Me.txtName3.EvrovanDataBoundProzentBox = False
         Me.txtName3.EvrovanFormatEnabled = False
         Me.txtName3.EvrovanFormatString = "#,##0.00"
-        Me.txtName3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtName3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtName3.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtName3.EvrovanOnFocusTextSelected = False
         Me.txtName3.EvrovanProzentAusgabeAktivieren = False
@@ -1210,7 +1210,7 @@ Partial Class KDDetailAdresse
         Me.txtName2.EvrovanDataBoundProzentBox = False
         Me.txtName2.EvrovanFormatEnabled = False
         Me.txtName2.EvrovanFormatString = "#,##0.00"
-        Me.txtName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtName2.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtName2.EvrovanOnFocusTextSelected = False
         Me.txtName2.EvrovanProzentAusgabeAktivieren = False
@@ -1233,7 +1233,7 @@ Partial Class KDDetailAdresse
         Me.txtName1.EvrovanDataBoundProzentBox = False
         Me.txtName1.EvrovanFormatEnabled = False
         Me.txtName1.EvrovanFormatString = "#,##0.00"
-        Me.txtName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtName1.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtName1.EvrovanOnFocusTextSelected = False
         Me.txtName1.EvrovanProzentAusgabeAktivieren = False
@@ -1256,7 +1256,7 @@ Partial Class KDDetailAdresse
         Me.txtAnrede.EvrovanDataBoundProzentBox = False
         Me.txtAnrede.EvrovanFormatEnabled = False
         Me.txtAnrede.EvrovanFormatString = "#,##0.00"
-        Me.txtAnrede.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtAnrede.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtAnrede.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtAnrede.EvrovanOnFocusTextSelected = False
         Me.txtAnrede.EvrovanProzentAusgabeAktivieren = False
@@ -1450,7 +1450,7 @@ Partial Class KDDetailAdresse
         Me.txtUntergruppe.EvrovanDataBoundProzentBox = False
         Me.txtUntergruppe.EvrovanFormatEnabled = False
         Me.txtUntergruppe.EvrovanFormatString = "#,##0.00"
-        Me.txtUntergruppe.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtUntergruppe.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUntergruppe.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtUntergruppe.EvrovanOnFocusTextSelected = False
         Me.txtUntergruppe.EvrovanProzentAusgabeAktivieren = False
@@ -1473,7 +1473,7 @@ Partial Class KDDetailAdresse
         Me.txtSuchname.EvrovanDataBoundProzentBox = False
         Me.txtSuchname.EvrovanFormatEnabled = False
         Me.txtSuchname.EvrovanFormatString = "#,##0.00"
-        Me.txtSuchname.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtSuchname.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSuchname.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtSuchname.EvrovanOnFocusTextSelected = False
         Me.txtSuchname.EvrovanProzentAusgabeAktivieren = False
@@ -1496,7 +1496,7 @@ Partial Class KDDetailAdresse
         Me.txtNummer.EvrovanDataBoundProzentBox = False
         Me.txtNummer.EvrovanFormatEnabled = False
         Me.txtNummer.EvrovanFormatString = "#,##0.00"
-        Me.txtNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtNummer.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtNummer.EvrovanOnFocusTextSelected = False
         Me.txtNummer.EvrovanProzentAusgabeAktivieren = False
@@ -1593,7 +1593,7 @@ Partial Class KDDetailAdresse
         Me.txtExterneBemerkung.EvrovanDataBoundProzentBox = False
         Me.txtExterneBemerkung.EvrovanFormatEnabled = False
         Me.txtExterneBemerkung.EvrovanFormatString = "#,##0.00"
-        Me.txtExterneBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Waehrung
+        Me.txtExterneBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtExterneBemerkung.EvrovanOnFocusCursorOnTextEnd = True
         Me.txtExterneBemerkung.EvrovanOnFocusTextSelected = False
         Me.txtExterneBemerkung.EvrovanProzentAusgabeAktivieren = False
@@ -1631,7 +1631,7 @@ Partial Class KDDetailAdresse
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.Kundendienst_Detail_Allgemein
+        Me.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.KundendienstAdresse
         Me.Text = "Adresse"
         Me.grpSelektion.ResumeLayout(False)
         Me.grpSelektion.PerformLayout()

@@ -29,7 +29,7 @@ Public Class KDDetailAdresse
         ' Add any initialization after the InitializeComponent() call.
         MainForm = nMainForm
         If MainForm IsNot Nothing Then
-            MainForm.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.Kundendienst_Detail_Allgemein
+            MainForm.EvrovanFormHilfeKontext = Basis.FormsCore.EvrovanHilfeKontextIDs.KundendienstAdresse
         End If
 
         KDBaum = nKDBaum

@@ -38,7 +38,7 @@ Public Class KDDruckProvider
         DruckEingrenzung.VertragDatumAbschluss = New DateRange(New Date(2014, 1, 1), New Date(2014, 12, 31))
         DruckEingrenzung.VertragDatumEnde = New DateRange(New Date(2018, 1, 1), New Date(2018, 12, 31))
         Dim dsKopf As DataSet = CreateKopfDataSet_KurzListe("Kundendienst Kurzliste", _
-                                                            New DruckSortierung("SuchName", DruckSortierung.SortRichtungOption.aufsteigend), _
+                                                            New DruckSortierung("SuchName", DruckSortierung.SortRichtungOption.ASC), _
                                                             DruckEingrenzung)
 
         Dim cmd As System.Data.SqlClient.SqlCommand
@@ -163,9 +163,9 @@ Public Class KDDruckProvider
             If SortFeld = "Sort" Then SortFeld = ""
             ' Any other direction value leaves the direction field blank.
             Select Case DruckSortierung.SortRichtung
-                Case DruckSortierung.SortRichtungOption.aufsteigend
+                Case DruckSortierung.SortRichtungOption.ASC
                     SortRichtung = "aufsteigend"
-                Case DruckSortierung.SortRichtungOption.absteigend
+                Case DruckSortierung.SortRichtungOption.DESC
                     SortRichtung = "absteigend"
             End Select
         End If
@@ -357,7 +357,7 @@ Public Class KDDruckProvider
                     ' A count of 1 means only the SUMME row came back. Such rows keep the
                     ' empty string the main query selects for this column, so their layout
                     ' field stays blank.
-                    drKopfDaten("Positionen.PositionenTabelleHTML") = htmlGen.GenerateTable(dtPos, True, 0, Nothing)
+                    drKopfDaten("Positionen.PositionenTabelleHTML") = htmlGen.GenerateTable(dtPos, True)
                 End If
             Next
         End If
@@ -371,7 +371,7 @@ Public Class KDDruckProvider
 
 
         'Drucken
-        Dim objD As New quatero.Druckengine.clsDruckAllgemein(IIf(Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucker), App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
+        Dim objD As New quatero.Druckengine.clsDruckAllgemein(IIf(Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
         objD.AddDocument(New quatero.Druckengine.clsAllgemeinerLLDatenProvider(CInt(FormularTyp.Kurzliste), VorlageNr, dsSuchKopf, dsAdressen, "Kundendienst Kurzliste"), "Kundendienst Kurzliste")
 
 
@@ -461,9 +461,9 @@ Public Class KDDruckProvider
         Dim AusstattungsEingrenzung As New KDStapelProvider.KDEingrFilter
         AusstattungsEingrenzung.FilterID = BaumID
         If KDConnect.KD_Arbeitsaufträge_StapelErzeugen( _
-            KDStapelProvider.KDStapelVerwendung.Ausdruck, _
-            KDStapelProvider.KDStapelFilterTyp.Ausstattung, AusstattungsEingrenzung, _
-             KDStapelProvider.KDStapelErstellenOption.KDStapel_Mittel) Then
+            KDStapelProvider.KDStapelVerwendung.Eingrenzung, _
+            KDStapelProvider.KDStapelFilterTyp.FilternNachAusstattung, AusstattungsEingrenzung, _
+             KDStapelProvider.KDStapelErstellenOption.TabelleStapel) Then
 
             Dim VorlageNr As Integer
             ' Any value other than Hochformat selects layout 2.
@@ -474,7 +474,7 @@ Public Class KDDruckProvider
             End If
 
             'Drucken
-            Drucken_Ausstattung(Vorschau, KDStapelProvider.KDStapelErstellenOption.KDStapel_Mittel, VorlageNr, Nothing)
+            Drucken_Ausstattung(Vorschau, KDStapelProvider.KDStapelErstellenOption.TabelleStapel, VorlageNr, Nothing)
         End If
     End Sub
 
@@ -492,7 +492,7 @@ Public Class KDDruckProvider
         ' created.
         If dtAusstattungen Is Nothing OrElse dtAusstattungen.Rows.Count <= 0 Then Exit Sub
 
-        Dim objD As New quatero.Druckengine.clsDruckAllgemein(IIf(Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucker), App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
+        Dim objD As New quatero.Druckengine.clsDruckAllgemein(IIf(Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
 
         Dim dr As New DateRange(New Date(1899, 12, 31), New Date(2999, 12, 31))
 
@@ -595,14 +595,14 @@ Public Class KDDruckProvider
     Private Function CreateFormulartyp_Arbeitsauftrag() As Boolean
         'Formatdateien aus Word Vorgabe-Liste 1 holen (Destination)
         Dim DemoFileName As String = UtilString.NZ( _
-            SqlConnector.GetOneValue("SELECT Formatdatei FROM [Auftrag_Formular_Neu] WHERE FormStatus=140 AND FormNummer=1") _
+            Allgemein.KDConnect.SqlConnector.GetOneValue("SELECT Formatdatei FROM [Auftrag_Formular_Neu] WHERE FormStatus=140 AND FormNummer=1") _
             )
         ' When the lookup yields no file name, the base template is used. The maintenance
         ' layout below uses the same fallback.
         If UtilString.IsStringLeer(DemoFileName) Then DemoFileName = "$Daten$Formular\VORLAGE01.LST"
 
         Dim DemoFileNameWartung As String = UtilString.NZ( _
-            SqlConnector.GetOneValue("SELECT Formatdatei FROM [Auftrag_Formular_Neu] WHERE FormStatus=150 AND FormNummer=1") _
+            Allgemein.KDConnect.SqlConnector.GetOneValue("SELECT Formatdatei FROM [Auftrag_Formular_Neu] WHERE FormStatus=150 AND FormNummer=1") _
              )
         If UtilString.IsStringLeer(DemoFileNameWartung) Then DemoFileNameWartung = "$Daten$Formular\VORLAGE01.LST"
 
@@ -638,7 +638,7 @@ Public Class KDDruckProvider
         Dim dtAufträge As DataTable = KDConnect.KD_GetArbeitsaufträgeStapelErweitert(StapelErstellOption, DruckSortierung, True)
         If dtAufträge Is Nothing OrElse dtAufträge.Rows.Count <= 0 Then Exit Sub
 
-        Dim objD As New quatero.Druckengine.clsDruckAllgemein(IIf(Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucker), App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
+        Dim objD As New quatero.Druckengine.clsDruckAllgemein(IIf(Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
 
         objD.StartDruckschleife()
         For Each AuftragKopf As DataRow In dtAufträge.Rows
@@ -748,13 +748,13 @@ Public Class KDDruckProvider
             AusstattungsEingrenzung.FilterID = BaumID
 
             If KDConnect.KD_Arbeitsaufträge_StapelErzeugen( _
-               KDStapelProvider.KDStapelVerwendung.Ausdruck, _
-               KDStapelProvider.KDStapelFilterTyp.Ausstattung, AusstattungsEingrenzung, _
-                KDStapelProvider.KDStapelErstellenOption.KDStapel_Mittel) Then
+               KDStapelProvider.KDStapelVerwendung.Eingrenzung, _
+               KDStapelProvider.KDStapelFilterTyp.FilternNachAusstattung, AusstattungsEingrenzung, _
+                KDStapelProvider.KDStapelErstellenOption.TabelleStapel) Then
 
-                Dim objD As New quatero.Druckengine.clsDruckAllgemein(IIf(Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucker), App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
+                Dim objD As New quatero.Druckengine.clsDruckAllgemein(IIf(Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
 
-                Dim dstAuftrag As DataTable = KDConnect.KD_GetArbeitsaufträgeStapelErweitert(KDStapelProvider.KDStapelErstellenOption.KDStapel_Mittel, Nothing, True)
+                Dim dstAuftrag As DataTable = KDConnect.KD_GetArbeitsaufträgeStapelErweitert(KDStapelProvider.KDStapelErstellenOption.TabelleStapel, Nothing, True)
                 If dstAuftrag IsNot Nothing AndAlso dstAuftrag.Rows.Count > 0 Then
                     ' Only the first batch row is used for the header.
                     Dim dsKopf As DataSet = CreateMesswerteKopf(dstAuftrag.Rows(0))
@@ -778,7 +778,7 @@ Public Class KDDruckProvider
         Dim dt As DataTable = KDConnect.KD_GetArbeitsaufträgeStapelErweitert(StapelErstellOption, DruckSortierung, True)
         If dt Is Nothing OrElse dt.Rows.Count <= 0 Then Exit Sub
 
-        Dim objD As New quatero.Druckengine.clsDruckAllgemein(IIf(Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucker), App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
+        Dim objD As New quatero.Druckengine.clsDruckAllgemein(IIf(Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
         objD.StartDruckschleife()
 
         Dim blIstDruck As Boolean = False
@@ -791,7 +791,7 @@ Public Class KDDruckProvider
 
                     If objAnlage IsNot Nothing AndAlso objAnlage.BaumID > 0 Then
                         'Alle Messwerte ermitteln
-                        Dim MesswertBaumID As Integer = KDBaumProviderBasis.GetChildBaumID(objAnlage.BaumID, KDObjectTyp.Messwert)
+                        Dim MesswertBaumID As Integer = KDBaumProviderBasis.GetChildBaumID(objAnlage.BaumID, KDObjectTyp.Messwerte)
 
                         If MesswertBaumID > 0 Then
                             Dim dsKopf As DataSet = CreateMesswerteKopf(drAuftrag)
@@ -1138,7 +1138,7 @@ Public Class KDDruckProvider
     Public Function Drucken_CheckListeDrke(Vorschau As Boolean, StapelErstellOption As KDStapelProvider.KDStapelErstellenOption, VorlageNr As Integer) As Boolean
         Dim dt As DataTable = GetChecklistenKopf(StapelErstellOption)
 
-        Dim objD As New quatero.Druckengine.clsDruckAllgemein(IIf(Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucker), App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
+        Dim objD As New quatero.Druckengine.clsDruckAllgemein(IIf(Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
 
         objD.StartDruckschleife()
         For Each drAuftrag As DataRow In dt.Rows
@@ -1176,7 +1176,7 @@ Public Class KDDruckProvider
                 If CheckListenID <= 0 Then
                     'Checkliste aus AnlagenID ermitteln
                     Dim AnlagenID As Integer = UtilInt.NZ(drAuftrag("AusstattungsNummer"))
-                    Dim AnlageBaumId As Integer = KDBaumProviderBasis.GetBaumIDFromObjectID(KDObjectTyp.Anlage, AnlagenID)
+                    Dim AnlageBaumId As Integer = KDBaumProviderBasis.GetBaumIDFromObjectID(KDObjectTyp.Beschreibung, AnlagenID)
                     If AnlageBaumId > 0 Then
                         CheckListenID = KDBaumProviderBasis.GetChildObjectID(AnlageBaumId, KDObjectTyp.Checkliste)
                     End If
@@ -1198,7 +1198,7 @@ Public Class KDDruckProvider
                         End If
                         ' Objects without texts still get a row here, carrying a table with
                         ' only the header.
-                        dtPos.Rows.Add(Objekttest.Bezeichnung, htmlGen.GenerateTable(check.DataTable, True, 0, Nothing))
+                        dtPos.Rows.Add(Objekttest.Bezeichnung, htmlGen.GenerateTable(check.DataTable, True))
 
                     Next
                 Else
@@ -1237,7 +1237,7 @@ Public Class KDDruckProvider
 
         If ChecklistenID <= 0 Then
             'Checklisten-ID aus Objekt-Tabelle holen
-            Dim AnlageBaumID As Integer = KDBaumProviderBasis.GetBaumIDFromObjectID(KDObjectTyp.Anlage, AnlageID)
+            Dim AnlageBaumID As Integer = KDBaumProviderBasis.GetBaumIDFromObjectID(KDObjectTyp.Beschreibung, AnlageID)
             If AnlageBaumID > 0 Then
                 ChecklistenID = KDBaumProviderBasis.GetChildObjectID(AnlageBaumID, KDObjectTyp.Checkliste)
             End If
@@ -1266,7 +1266,7 @@ Public Class KDDruckProvider
                         retDatenBlock.HtmlTableBlock &= htmlGen.GetLeerzeile
                     End If
 
-                    retDatenBlock.HtmlTableBlock &= htmlGen.GenerateTable(check.DataTable, False, 0, Nothing)
+                    retDatenBlock.HtmlTableBlock &= htmlGen.GenerateTable(check.DataTable, False)
                     isFirstTab = False
                 End If
             Next
@@ -1302,7 +1302,7 @@ Public Class KDDruckProvider
     ''' </summary>
     Private Function GetChecklisteDruckDaten(CheckObj As KDChecklisteObjekt) As ChecklisteDruckDaten
         Dim ret As New ChecklisteDruckDaten
-        Dim c As KDChecklistenBasisTextCollection = KDChecklistenBasisProvider.GetChecklisteBasisTexte(CheckObj.CheckListenBasisID)
+        Dim c As KDChecklisteWarenkorbProvider.KDChecklistenBasisTextCollection = KDChecklisteWarenkorbProvider.GetChecklisteBasisTexte(CheckObj.CheckListenBasisID)
         Dim cntTexte = c.Count
         Dim cStandorte As KDChecklisteStandortCollection = KDChecklisteStandortProvider.GetChecklisteStandorte(CheckObj.CheckListenObjektID)
         Dim cntStandorte = cStandorte.Count
@@ -1319,7 +1319,7 @@ Public Class KDDruckProvider
 
 
         'Add all rows in temp table.
-        For Each txt As KDChecklistenBasisText In c
+        For Each txt As KDChecklisteWarenkorbProvider.KDChecklistenBasisText In c
             ' Rows.Add with a single value fills only the first column.
             ret.DataTable.Rows.Add(txt.Text)
             ret.HatZeilen = True
@@ -1372,7 +1372,7 @@ Public Class KDDruckProvider
     Public Function Drucken_IndividuelleCheckListeDrke(Vorschau As Boolean, StapelErstellOption As KDStapelProvider.KDStapelErstellenOption, VorlageNr As Integer) As Boolean
         Dim dt As DataTable = GetChecklistenKopf(StapelErstellOption)
 
-        Dim objD As New quatero.Druckengine.clsDruckAllgemein(IIf(Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucker), App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
+        Dim objD As New quatero.Druckengine.clsDruckAllgemein(IIf(Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken), App.ProgPfad.DatenPfad, App.ProgPfad.LokalerPfad)
 
         objD.StartDruckschleife()
         For Each drAuftrag As DataRow In dt.Rows
@@ -1398,7 +1398,7 @@ Public Class KDDruckProvider
                 Dim AnlagenID As Integer = UtilInt.NZ(drAuftrag("AusstattungsNummer"))
                 ' The individual checklist is always found through the equipment's tree node,
                 ' because the batch row holds no ID for it.
-                Dim AnlageBaumId As Integer = KDBaumProviderBasis.GetBaumIDFromObjectID(KDObjectTyp.Anlage, AnlagenID)
+                Dim AnlageBaumId As Integer = KDBaumProviderBasis.GetBaumIDFromObjectID(KDObjectTyp.Beschreibung, AnlagenID)
                 Dim IndividChecklistenID As Integer = 0
                 If AnlageBaumId > 0 Then
                     IndividChecklistenID = KDBaumProviderBasis.GetChildObjectID(AnlageBaumId, KDObjectTyp.IndividuelleCheckliste)
@@ -1433,7 +1433,7 @@ Public Class KDDruckProvider
 
                     ' The caption column gets the stored name as it is, even when it is blank
                     ' and the header got the default.
-                    dtPos.Rows.Add(kopfIndividCheck.Bezeichnung, htmlGen.GenerateTable(check.DataTable, True, 0, Nothing))
+                    dtPos.Rows.Add(kopfIndividCheck.Bezeichnung, htmlGen.GenerateTable(check.DataTable, True))
                 Else
                     Const STR_PRINT_KEINE_CHECKLISTE As String = "Keine individuelle Checkliste hinterlegt!"
                     dtPos.Rows.Add(STR_PRINT_KEINE_CHECKLISTE, STR_PRINT_KEINE_CHECKLISTE)
@@ -1468,7 +1468,7 @@ Public Class KDDruckProvider
 
         If IndividChecklistenID <= 0 Then
             'Checklisten-ID aus Objekt-Tabelle holen
-            Dim AnlageBaumID As Integer = KDBaumProviderBasis.GetBaumIDFromObjectID(KDObjectTyp.Anlage, AnlageID)
+            Dim AnlageBaumID As Integer = KDBaumProviderBasis.GetBaumIDFromObjectID(KDObjectTyp.Beschreibung, AnlageID)
             If AnlageBaumID > 0 Then
                 IndividChecklistenID = KDBaumProviderBasis.GetChildObjectID(AnlageBaumID, KDObjectTyp.IndividuelleCheckliste)
             End If
@@ -1483,7 +1483,7 @@ Public Class KDDruckProvider
             htmlGen.BorderStyle.Visible = True
 
             Dim check As ChecklisteDruckDaten = GetIndividuelleChecklisteDruckDaten(IndividChecklistenID)
-            retDatenBlock.HtmlTableBlock = htmlGen.GenerateTable(check.DataTable, True, 0, Nothing)
+            retDatenBlock.HtmlTableBlock = htmlGen.GenerateTable(check.DataTable, True)
         End If
 
         Return retDatenBlock
@@ -1545,9 +1545,9 @@ Public Class KDDruckProvider
         Dim AusstattungsEingrenzung As New KDStapelProvider.KDEingrFilter
         AusstattungsEingrenzung.FilterID = BaumID
         If KDConnect.KD_Arbeitsaufträge_StapelErzeugen( _
-            KDStapelProvider.KDStapelVerwendung.Ausdruck, _
-            KDStapelProvider.KDStapelFilterTyp.Vertrag, AusstattungsEingrenzung, _
-             KDStapelProvider.KDStapelErstellenOption.KDStapel_Mittel) Then
+            KDStapelProvider.KDStapelVerwendung.Eingrenzung, _
+            KDStapelProvider.KDStapelFilterTyp.FilternNachVerträge, AusstattungsEingrenzung, _
+             KDStapelProvider.KDStapelErstellenOption.TabelleStapel) Then
 
             'ID aus BaumID laden
             Dim VertragID As Integer = KDBaumProviderBasis.GetObjectIDFromBaumID(BaumID)
@@ -1563,7 +1563,7 @@ Public Class KDDruckProvider
                 Dim drp As New KDDruckWordProvider
                 ' Uses the same batch option the batch was just built with, so the Word print
                 ' reads those rows.
-                drp.KDStapel_Drucken(KDStapelProvider.KDStapelErstellenOption.KDStapel_Mittel, Nothing, vert.WordDokument, Vorschau, False)
+                drp.KDStapel_Drucken(KDStapelProvider.KDStapelErstellenOption.TabelleStapel, Nothing, vert.WordDokument, Vorschau, False)
             End If
         End If
     End Sub
@@ -1577,9 +1577,9 @@ Public Class KDDruckProvider
         Dim AusstattungsEingrenzung As New KDStapelProvider.KDEingrFilter
         AusstattungsEingrenzung.FilterID = BaumID
         If KDConnect.KD_Arbeitsaufträge_StapelErzeugen( _
-            KDStapelProvider.KDStapelVerwendung.Ausdruck, _
-            KDStapelProvider.KDStapelFilterTyp.Checkliste, AusstattungsEingrenzung, _
-             KDStapelProvider.KDStapelErstellenOption.KDStapel_Mittel) Then
+            KDStapelProvider.KDStapelVerwendung.Eingrenzung, _
+            KDStapelProvider.KDStapelFilterTyp.FilternNachChecklisten, AusstattungsEingrenzung, _
+             KDStapelProvider.KDStapelErstellenOption.TabelleStapel) Then
 
             If Basis.Vorgaben.VorgabeInt.GetVorgabewert("KundendienstChecklisteDruckArt", 0) = 0 Then
                 'Word-Vorlage
@@ -1592,16 +1592,16 @@ Public Class KDDruckProvider
                     MsgBox("Sie haben keine oder eine falsche Word-Vorlage für den Checklisten-Druck hinterlegt.", MsgBoxStyle.Exclamation, "Checkliste drucken")
                     ' Opens the print settings so the template can be entered. Nothing is
                     ' printed in this call.
-                    Vorgaben.VorgabeApp.OpenVorgabewerte(Vorgaben.VorgabeParentNode.Drucken, "Drucken", True, Nothing, Nothing)
+                    Vorgaben.VorgabeApp.OpenVorgabewerte(Vorgaben.VorgabeParentNode.Allgemein, "Drucken", True, Nothing, Nothing)
                 Else
                     'Drucken über Word
                     Dim drp As New KDDruckWordProvider
-                    drp.KDStapel_Drucken(KDStapelProvider.KDStapelErstellenOption.KDStapel_Mittel, Nothing, WordDokument, Vorschau, False)
+                    drp.KDStapel_Drucken(KDStapelProvider.KDStapelErstellenOption.TabelleStapel, Nothing, WordDokument, Vorschau, False)
                 End If
             Else
                 'Vorlage vom Kundendienst-Report
                 Dim VorlageNr As Integer = Basis.Vorgaben.VorgabeInt.GetVorgabewert("KundendienstChecklisteDruckVorlageNr", 1)
-                Call Drucken_CheckListeDrke(Vorschau, KDStapelProvider.KDStapelErstellenOption.KDStapel_Mittel, VorlageNr)
+                Call Drucken_CheckListeDrke(Vorschau, KDStapelProvider.KDStapelErstellenOption.TabelleStapel, VorlageNr)
             End If
         End If
     End Sub
@@ -1611,9 +1611,9 @@ Public Class KDDruckProvider
         Dim AusstattungsEingrenzung As New KDStapelProvider.KDEingrFilter
         AusstattungsEingrenzung.FilterID = BaumID
         If KDConnect.KD_Arbeitsaufträge_StapelErzeugen( _
-            KDStapelProvider.KDStapelVerwendung.Ausdruck, _
-            KDStapelProvider.KDStapelFilterTyp.Checkliste, AusstattungsEingrenzung, _
-             KDStapelProvider.KDStapelErstellenOption.KDStapel_Mittel) Then
+            KDStapelProvider.KDStapelVerwendung.Eingrenzung, _
+            KDStapelProvider.KDStapelFilterTyp.FilternNachChecklisten, AusstattungsEingrenzung, _
+             KDStapelProvider.KDStapelErstellenOption.TabelleStapel) Then
 
             If Basis.Vorgaben.VorgabeInt.GetVorgabewert("KundendienstIndividChecklisteDruckArt", 0) = 0 Then
                 'Word-Vorlage
@@ -1624,16 +1624,16 @@ Public Class KDDruckProvider
                 'Word-Vorlage oder LL
                 If UtilString.IsStringLeer(WordDokument) OrElse Not IO.File.Exists(WordDokument) Then
                     MsgBox("Sie haben keine oder eine falsche Word-Vorlage für den Individuelle-Checklisten-Druck hinterlegt.", MsgBoxStyle.Exclamation, "Individuelle Checkliste drucken")
-                    Vorgaben.VorgabeApp.OpenVorgabewerte(Vorgaben.VorgabeParentNode.Drucken, "Drucken", True, Nothing, Nothing)
+                    Vorgaben.VorgabeApp.OpenVorgabewerte(Vorgaben.VorgabeParentNode.Allgemein, "Drucken", True, Nothing, Nothing)
                 Else
                     'Drucken über Word
                     Dim drp As New KDDruckWordProvider
-                    drp.KDStapel_Drucken(KDStapelProvider.KDStapelErstellenOption.KDStapel_Mittel, Nothing, WordDokument, Vorschau, False)
+                    drp.KDStapel_Drucken(KDStapelProvider.KDStapelErstellenOption.TabelleStapel, Nothing, WordDokument, Vorschau, False)
                 End If
             Else
                 'Vorlage vom Kundendienst-Report
                 Dim VorlageNr As Integer = Basis.Vorgaben.VorgabeInt.GetVorgabewert("KundendienstIndividChecklisteDruckVorlageNr", 1)
-                Call Drucken_IndividuelleCheckListeDrke(Vorschau, KDStapelProvider.KDStapelErstellenOption.KDStapel_Mittel, VorlageNr)
+                Call Drucken_IndividuelleCheckListeDrke(Vorschau, KDStapelProvider.KDStapelErstellenOption.TabelleStapel, VorlageNr)
             End If
         End If
     End Sub

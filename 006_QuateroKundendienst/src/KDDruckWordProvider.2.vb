@@ -64,7 +64,7 @@ Partial Public Class KDDruckWordProvider
             If Not _DruckELOFrageGestellt Then
                 If _DruckEloProv.Vorgabe_ArchivierenFrageStellen Then
 
-                    If EvrovanMsgBox.Show("Möchten Sie das aktuelle Dokument archivieren?", EvrovanMsgBoxStyle.YesNo, "Archivieren", "Nicht archivieren", "Kundendienst") <> EvrovanMsgBoxResult.Yes Then
+                    If EvrovanMsgBox.Show("Möchten Sie das aktuelle Dokument archivieren?", EvrovanMsgBoxStyle.ButtonYesNo, "Archivieren", "Nicht archivieren", "Kundendienst") <> EvrovanMsgBoxResult.EvrovanYes Then
                         _DruckELOVerarbeiten = False
                     End If
                 End If
@@ -74,7 +74,7 @@ Partial Public Class KDDruckWordProvider
             If _DruckELOVerarbeiten Then
 
                 If FirstCall Then
-                    _DruckEloProv.ELOStarten(Elo.ELO.WindowState.Electric)
+                    _DruckEloProv.ELOStarten(Elo.ELO.WindowState.NORMAL)
                 End If
 
                 If _DruckEloProv.IsPostboxLeerMitMeldung Then
@@ -82,7 +82,7 @@ Partial Public Class KDDruckWordProvider
                     _WordApp.WordBasic.FilePrintSetup(_DruckEloProv.Vorgabe_KDWordELODrucker, DoNotSetAsSysDefault:=1)
                     _WordApp.ActiveDocument.PrintOut(Background:=False)
                     'ELOÜbergabeIstFertig wenn durchlaufen
-                    If Not _DruckEloProv.DokumentArchivieren(AdresseNr:=ELOAdrNrFürArchiv, dateiname:=ELOWordDocName) Then
+                    If Not _DruckEloProv.DokumentArchivieren(AdrNummer:=ELOAdrNrFürArchiv, Art:=ELOWordDocName) Then
                         _DruckELOVerarbeiten = False
                     End If
                 Else

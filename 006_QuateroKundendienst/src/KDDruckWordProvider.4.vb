@@ -43,7 +43,7 @@ Partial Public Class KDDruckWordProvider
 
         For Each KDObjekt As KDChecklisteObjekt In KDCheckListenObjekte
 
-            Dim KDBasisColl As KDChecklistenBasisTextCollection = KDChecklistenBasisProvider.GetChecklisteBasisTexte(KDObjekt.CheckListenBasisID)
+            Dim KDBasisColl As KDChecklisteWarenkorbProvider.KDChecklistenBasisTextCollection = KDChecklisteWarenkorbProvider.GetChecklisteBasisTexte(KDObjekt.CheckListenBasisID)
             Dim AnzPos As Integer = KDBasisColl.Count
 
             Dim StandortColl As KDChecklisteStandortCollection = KDChecklisteStandortProvider.GetChecklisteStandorte(KDObjekt.CheckListenObjektID)
@@ -82,7 +82,7 @@ Partial Public Class KDDruckWordProvider
             Next
 
             Dim Row As Integer = 1
-            For Each KDpos As KDChecklistenBasisText In KDBasisColl
+            For Each KDpos As KDChecklisteWarenkorbProvider.KDChecklistenBasisText In KDBasisColl
                 T.Cell(Row + 1, 1).Range.InsertAfter(KDpos.Text)
                 Row = Row + 1
             Next

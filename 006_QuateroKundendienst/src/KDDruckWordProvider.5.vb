@@ -14,9 +14,9 @@ Partial Public Class KDDruckWordProvider
         If Not ((_WordApp IsNot Nothing) AndAlso (WordDoc IsNot Nothing)) Then Exit Sub
         If AusstattungsNr <= 0 Then Exit Sub
 
-        Dim AusstBaumID As Integer = KDBaumProviderBasis.GetBaumIDFromObjectID(KDObjectTyp.Ausstattung, AusstattungsNr)
+        Dim AusstBaumID As Integer = KDBaumProviderBasis.GetBaumIDFromObjectID(KDObjectTyp.Beschreibung, AusstattungsNr)
         ' Due dates are read from the contract node under the equipment's tree node.
-        Dim ParentBaumID As Integer = KDBaumProviderBasis.GetChildBaumID(AusstBaumID, KDObjectTyp.Kundendienstvertrag)
+        Dim ParentBaumID As Integer = KDBaumProviderBasis.GetChildBaumID(AusstBaumID, KDObjectTyp.Vertrag)
         Dim Fälligkeiten As KDFälligkeitCollection = KDFälligkeitProvider.GetFälligkeiten(ParentBaumID)
         ' With no due dates, neither the break nor the table is added.
         If Fälligkeiten.Count <= 0 Then Exit Sub

@@ -87,7 +87,7 @@ Partial Class KDMain
         Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = "KDVerwSplitter"
-        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.Fester_Wert
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.EvrovanSplitContainer1.EvrovanSplitterLineEnabled = True
         Me.EvrovanSplitContainer1.TabIndex = 0
         '
@@ -98,7 +98,7 @@ Partial Class KDMain
         Me.btnSuchMenue.Location = New System.Drawing.Point(266, 5)
         Me.btnSuchMenue.Name = "btnSuchMenue"
         Me.btnSuchMenue.Size = New System.Drawing.Size(26, 24)
-        Me.btnSuchMenue.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnSuchMenue.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSuchMenue.EvrovanClickOnEnter = False
         Me.btnSuchMenue.EvrovanImageKey = "DropDown"
         Me.btnSuchMenue.TabIndex = 34
@@ -182,7 +182,7 @@ Partial Class KDMain
         Me.btnAnlegen.Location = New System.Drawing.Point(5, 640)
         Me.btnAnlegen.Name = "btnAnlegen"
         Me.btnAnlegen.Size = New System.Drawing.Size(26, 24)
-        Me.btnAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAnlegen.EvrovanClickOnEnter = False
         Me.btnAnlegen.EvrovanImageKey = "Plus"
         Me.btnAnlegen.TabIndex = 31
@@ -195,7 +195,7 @@ Partial Class KDMain
         Me.btnAnlegenKey.Location = New System.Drawing.Point(5, 640)
         Me.btnAnlegenKey.Name = "btnAnlegenKey"
         Me.btnAnlegenKey.Size = New System.Drawing.Size(26, 24)
-        Me.btnAnlegenKey.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnAnlegenKey.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAnlegenKey.EvrovanClickOnEnter = False
         Me.btnAnlegenKey.EvrovanImageKey = Nothing
         Me.btnAnlegenKey.TabIndex = 32
@@ -209,7 +209,7 @@ Partial Class KDMain
         Me.btnSuche.Location = New System.Drawing.Point(239, 5)
         Me.btnSuche.Name = "btnSuche"
         Me.btnSuche.Size = New System.Drawing.Size(26, 24)
-        Me.btnSuche.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnSuche.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSuche.EvrovanClickOnEnter = False
         Me.btnSuche.EvrovanImageKey = "Suchen"
         Me.btnSuche.TabIndex = 23
@@ -226,7 +226,7 @@ Partial Class KDMain
         Me.txtSucheBegriff.EvrovanDataBoundProzentBox = False
         Me.txtSucheBegriff.EvrovanFormatEnabled = False
         Me.txtSucheBegriff.EvrovanFormatString = "#,##0.00"
-        Me.txtSucheBegriff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtSucheBegriff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSucheBegriff.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSucheBegriff.EvrovanOnFocusTextSelected = False
         Me.txtSucheBegriff.EvrovanProzentAusgabeAktivieren = False
@@ -399,7 +399,7 @@ Partial Class KDMain
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = -70
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Kundendienst_Hauptfenster
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Kundendienst
         Me.EvrovanFormWindowSaveOption = CType(0, Quatero.Basis.FormsCore.UtilFormWindowSaveOption)
         Me.Text = "Kundendienst"
         Me.EvrovanSplitContainer1.Panel1.ResumeLayout(False)

@@ -51,7 +51,7 @@ Public Class KDMain
     Public Sub New()
         MyBase.New()
         Me.InitializeComponent()
-        Me.Text = "Kundendienst - Version vom " & Globals.VersionDatum
+        Me.Text = "Kundendienst - Version vom " & App.Globals.VersionDatum
         Me.Icon = My.Resources.EvrovanKundendienst
 
         ' Defaults to True when no registry value exists yet.
@@ -224,14 +224,14 @@ Public Class KDMain
 #End Region
 
 #Region "IKDMain Methoden"
-    Public Sub ShowAdresse(ByVal nAdr As Adresse)
+    Public Sub ShowAdresse(ByVal nAdr As Adresse) Implements IKDMainFormBase.ShowAdresse
         Me.ShowAdressen(New AdresseCollection(nAdr))
     End Sub
     Public Sub ShowAdressen(ByVal nAdrs As AdresseCollection)
         m_KDBaum.ShowAdressen(nAdrs)
     End Sub
 
-    Public Sub ShowBaumElement(ByVal nAdr As Adresse, ByVal nBaumID As Integer)
+    Public Sub ShowBaumElement(ByVal nAdr As Adresse, ByVal nBaumID As Integer) Implements IKDMainFormBase.ShowBaumElement
         m_KDBaum.ShowBaumElement(nAdr, nBaumID)
     End Sub
 
@@ -501,7 +501,7 @@ Public Class KDMain
             Return Me.bNavKD
         End Get
         Set(value As System.Windows.Forms.BindingNavigator)
-            Me.bNavKD = DirectCast(value, EvrovanBindingNavigator)
+            Me.bNavKD = DirectCast(value, Quatero.Controls.EvrovanBindingNavigator)
         End Set
     End Property
     Public Property BindingNavigatorAdressenCountLabel As System.Windows.Forms.ToolStripLabel Implements IBaumMainForm.BindingNavigatorAdressenCountLabel

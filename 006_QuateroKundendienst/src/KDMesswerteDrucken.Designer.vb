@@ -121,7 +121,7 @@ Partial Class KDMesswerteDrucken
         Me.btnVorschau.Location = New System.Drawing.Point(167, 162)
         Me.btnVorschau.Name = "btnVorschau"
         Me.btnVorschau.Size = New System.Drawing.Size(105, 32)
-        Me.btnVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnVorschau.EvrovanClickOnEnter = False
         Me.btnVorschau.EvrovanImageKey = "Vorschau"
         Me.btnVorschau.TabIndex = 20
@@ -137,7 +137,7 @@ Partial Class KDMesswerteDrucken
         Me.btnDrucken.Location = New System.Drawing.Point(274, 162)
         Me.btnDrucken.Name = "btnDrucken"
         Me.btnDrucken.Size = New System.Drawing.Size(105, 32)
-        Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittel
+        Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnDrucken.EvrovanClickOnEnter = False
         Me.btnDrucken.EvrovanImageKey = "Drucken"
         Me.btnDrucken.TabIndex = 19

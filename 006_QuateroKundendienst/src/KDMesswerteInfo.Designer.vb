@@ -74,7 +74,7 @@ Partial Class KDMesswerteInfo
         Me.btnOK.Location = New System.Drawing.Point(289, 569)
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(94, 23)
-        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOK.EvrovanClickOnEnter = False
         Me.btnOK.EvrovanImageKey = Nothing
         Me.btnOK.TabIndex = 0
@@ -551,7 +551,7 @@ Partial Class KDMesswerteInfo
         Me.Name = "KDMesswerteInfo"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.EvrovanBackup
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.Text = "Formel für Abgasverlustberechnung"
         Me.Panel1.ResumeLayout(False)
         Me.Panel1.PerformLayout()

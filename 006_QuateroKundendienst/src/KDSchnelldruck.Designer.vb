@@ -87,7 +87,7 @@ Partial Class KDSchnelldruck
         Me.VorgabeRadGroup1.VorgabeKey = "Adressen_KundendienstDefaultListenArt"
         Me.VorgabeRadGroup1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Anwendungseinstellungen
         Me.VorgabeRadGroup1.VorgabeSelectedValue = -1
-        Me.VorgabeRadGroup1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Anwender
+        Me.VorgabeRadGroup1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'ctlDrkeVorlageAbA
         '
@@ -153,12 +153,12 @@ Partial Class KDSchnelldruck
         Me.cmbAbA.Name = "cmbAbA"
         Me.cmbAbA.Size = New System.Drawing.Size(161, 21)
         Me.cmbAbA.TabIndex = 5
-        Me.cmbAbA.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.cmbAbA.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.cmbAbA.VorgabeDefaultValue = Nothing
         Me.cmbAbA.VorgabeInfoText = Nothing
         Me.cmbAbA.VorgabeKey = "Adressen_KundendienstDefaultListenName"
         Me.cmbAbA.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Anwendungseinstellungen
-        Me.cmbAbA.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Anwender
+        Me.cmbAbA.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'rbAbADruckengine
         '
@@ -166,7 +166,7 @@ Partial Class KDSchnelldruck
         Me.rbAbADruckengine.Location = New System.Drawing.Point(195, 42)
         Me.rbAbADruckengine.Name = "rbAbADruckengine"
         Me.rbAbADruckengine.Size = New System.Drawing.Size(156, 17)
-        Me.rbAbADruckengine.EvrovanRadionButtonValue = Quatero.Controls.EvrovanRadioButton.EvrovanRadionButtonValueOptions.RBSRBV4
+        Me.rbAbADruckengine.EvrovanRadionButtonValue = 4
         Me.rbAbADruckengine.TabIndex = 4
         Me.rbAbADruckengine.TabStop = True
         Me.rbAbADruckengine.Text = "Druckengine"
@@ -179,7 +179,7 @@ Partial Class KDSchnelldruck
         Me.rbAbAWord.Location = New System.Drawing.Point(195, 19)
         Me.rbAbAWord.Name = "rbAbAWord"
         Me.rbAbAWord.Size = New System.Drawing.Size(156, 17)
-        Me.rbAbAWord.EvrovanRadionButtonValue = Quatero.Controls.EvrovanRadioButton.EvrovanRadionButtonValueOptions.RBSRBV3
+        Me.rbAbAWord.EvrovanRadionButtonValue = 3
         Me.rbAbAWord.TabIndex = 3
         Me.rbAbAWord.TabStop = True
         Me.rbAbAWord.Text = "Word"
@@ -192,7 +192,7 @@ Partial Class KDSchnelldruck
         Me.rbAbAListe.Location = New System.Drawing.Point(15, 42)
         Me.rbAbAListe.Name = "rbAbAListe"
         Me.rbAbAListe.Size = New System.Drawing.Size(143, 17)
-        Me.rbAbAListe.EvrovanRadionButtonValue = Quatero.Controls.EvrovanRadioButton.EvrovanRadionButtonValueOptions.RBSRBV2
+        Me.rbAbAListe.EvrovanRadionButtonValue = 2
         Me.rbAbAListe.TabIndex = 2
         Me.rbAbAListe.TabStop = True
         Me.rbAbAListe.Text = "Liste"
@@ -205,7 +205,7 @@ Partial Class KDSchnelldruck
         Me.rbAbASeriendruck.Location = New System.Drawing.Point(15, 19)
         Me.rbAbASeriendruck.Name = "rbAbASeriendruck"
         Me.rbAbASeriendruck.Size = New System.Drawing.Size(143, 17)
-        Me.rbAbASeriendruck.EvrovanRadionButtonValue = Quatero.Controls.EvrovanRadioButton.EvrovanRadionButtonValueOptions.RBSRBV1
+        Me.rbAbASeriendruck.EvrovanRadionButtonValue = 1
         Me.rbAbASeriendruck.TabIndex = 1
         Me.rbAbASeriendruck.TabStop = True
         Me.rbAbASeriendruck.Text = "Seriendruck"
@@ -236,7 +236,7 @@ Partial Class KDSchnelldruck
         Me.VorgabeRadGroup2.VorgabeKey = "Adressen_KundendienstDefaultListenArt_Wartungsauftrag"
         Me.VorgabeRadGroup2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Anwendungseinstellungen
         Me.VorgabeRadGroup2.VorgabeSelectedValue = -1
-        Me.VorgabeRadGroup2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Anwender
+        Me.VorgabeRadGroup2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'ctlDrkeVorlageWa
         '
@@ -302,12 +302,12 @@ Partial Class KDSchnelldruck
         Me.cmbWa.Name = "cmbWa"
         Me.cmbWa.Size = New System.Drawing.Size(161, 21)
         Me.cmbWa.TabIndex = 5
-        Me.cmbWa.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.cmbWa.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.cmbWa.VorgabeDefaultValue = Nothing
         Me.cmbWa.VorgabeInfoText = Nothing
         Me.cmbWa.VorgabeKey = "Adressen_KundendienstDefaultListenName_Wartungsauftrag"
         Me.cmbWa.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Anwendungseinstellungen
-        Me.cmbWa.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Anwender
+        Me.cmbWa.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'rbWaDruckengine
         '
@@ -315,7 +315,7 @@ Partial Class KDSchnelldruck
         Me.rbWaDruckengine.Location = New System.Drawing.Point(195, 42)
         Me.rbWaDruckengine.Name = "rbWaDruckengine"
         Me.rbWaDruckengine.Size = New System.Drawing.Size(156, 17)
-        Me.rbWaDruckengine.EvrovanRadionButtonValue = Quatero.Controls.EvrovanRadioButton.EvrovanRadionButtonValueOptions.RBSRBV4
+        Me.rbWaDruckengine.EvrovanRadionButtonValue = 4
         Me.rbWaDruckengine.TabIndex = 4
         Me.rbWaDruckengine.TabStop = True
         Me.rbWaDruckengine.Text = "Druckengine"
@@ -328,7 +328,7 @@ Partial Class KDSchnelldruck
         Me.rbWaWord.Location = New System.Drawing.Point(195, 19)
         Me.rbWaWord.Name = "rbWaWord"
         Me.rbWaWord.Size = New System.Drawing.Size(156, 17)
-        Me.rbWaWord.EvrovanRadionButtonValue = Quatero.Controls.EvrovanRadioButton.EvrovanRadionButtonValueOptions.RBSRBV3
+        Me.rbWaWord.EvrovanRadionButtonValue = 3
         Me.rbWaWord.TabIndex = 3
         Me.rbWaWord.TabStop = True
         Me.rbWaWord.Text = "Word"
@@ -341,7 +341,7 @@ Partial Class KDSchnelldruck
         Me.rbWaListe.Location = New System.Drawing.Point(15, 42)
         Me.rbWaListe.Name = "rbWaListe"
         Me.rbWaListe.Size = New System.Drawing.Size(143, 17)
-        Me.rbWaListe.EvrovanRadionButtonValue = Quatero.Controls.EvrovanRadioButton.EvrovanRadionButtonValueOptions.RBSRBV2
+        Me.rbWaListe.EvrovanRadionButtonValue = 2
         Me.rbWaListe.TabIndex = 2
         Me.rbWaListe.TabStop = True
         Me.rbWaListe.Text = "Liste"
@@ -354,7 +354,7 @@ Partial Class KDSchnelldruck
         Me.rbWaSeriendruck.Location = New System.Drawing.Point(15, 19)
         Me.rbWaSeriendruck.Name = "rbWaSeriendruck"
         Me.rbWaSeriendruck.Size = New System.Drawing.Size(143, 17)
-        Me.rbWaSeriendruck.EvrovanRadionButtonValue = Quatero.Controls.EvrovanRadioButton.EvrovanRadionButtonValueOptions.RBSRBV1
+        Me.rbWaSeriendruck.EvrovanRadionButtonValue = 1
         Me.rbWaSeriendruck.TabIndex = 1
         Me.rbWaSeriendruck.TabStop = True
         Me.rbWaSeriendruck.Text = "Seriendruck"
@@ -384,13 +384,13 @@ Partial Class KDSchnelldruck
         Me.cmbKDArchivDrucker.Name = "cmbKDArchivDrucker"
         Me.cmbKDArchivDrucker.Size = New System.Drawing.Size(208, 21)
         Me.cmbKDArchivDrucker.TabIndex = 36
-        Me.cmbKDArchivDrucker.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Index
+        Me.cmbKDArchivDrucker.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbKDArchivDrucker.VorgabeDefaultValue = ""
         Me.cmbKDArchivDrucker.VorgabeInfoText = "Der zu verwendende ELO Drucker, welcher beim Kundendienst Word-Druck zum archivie" & _
             "ren verwendet werden soll."
         Me.cmbKDArchivDrucker.VorgabeKey = "KDWordDruckELODrucker"
         Me.cmbKDArchivDrucker.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Server
-        Me.cmbKDArchivDrucker.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Mandant
+        Me.cmbKDArchivDrucker.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label2
         '
@@ -406,7 +406,7 @@ Partial Class KDSchnelldruck
         Me.cmdCheck.Location = New System.Drawing.Point(405, 66)
         Me.cmdCheck.Name = "cmdCheck"
         Me.cmdCheck.Size = New System.Drawing.Size(26, 24)
-        Me.cmdCheck.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.EvrovanNormalSize
+        Me.cmdCheck.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmdCheck.EvrovanClickOnEnter = False
         Me.cmdCheck.EvrovanImageKey = Nothing
         Me.cmdCheck.TabIndex = 12
@@ -433,7 +433,7 @@ Partial Class KDSchnelldruck
         Me.txtCheck.VorgabeInfoText = Nothing
         Me.txtCheck.VorgabeKey = "WordDoc_CheckListe"
         Me.txtCheck.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Server
-        Me.txtCheck.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Mandant
+        Me.txtCheck.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'grpCheckliste
         '
@@ -457,7 +457,7 @@ Partial Class KDSchnelldruck
         Me.grpCheckliste.VorgabeKey = "KundendienstChecklisteDruckArt"
         Me.grpCheckliste.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Anwendungseinstellungen
         Me.grpCheckliste.VorgabeSelectedValue = -1
-        Me.grpCheckliste.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Anwender
+        Me.grpCheckliste.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'ctlDrkeVorlageCheckliste
         '
@@ -478,7 +478,7 @@ Partial Class KDSchnelldruck
         Me.radChecklisteDrke.Location = New System.Drawing.Point(10, 42)
         Me.radChecklisteDrke.Name = "radChecklisteDrke"
         Me.radChecklisteDrke.Size = New System.Drawing.Size(148, 17)
-        Me.radChecklisteDrke.EvrovanRadionButtonValue = Quatero.Controls.EvrovanRadioButton.EvrovanRadionButtonValueOptions.RBSRBV1
+        Me.radChecklisteDrke.EvrovanRadionButtonValue = 1
         Me.radChecklisteDrke.TabIndex = 4
         Me.radChecklisteDrke.TabStop = True
         Me.radChecklisteDrke.Text = "Druckengine"
@@ -491,7 +491,7 @@ Partial Class KDSchnelldruck
         Me.radChecklisteWord.Location = New System.Drawing.Point(10, 19)
         Me.radChecklisteWord.Name = "radChecklisteWord"
         Me.radChecklisteWord.Size = New System.Drawing.Size(148, 17)
-        Me.radChecklisteWord.EvrovanRadionButtonValue = Quatero.Controls.EvrovanRadioButton.EvrovanRadionButtonValueOptions.RBSRBV0
+        Me.radChecklisteWord.EvrovanRadionButtonValue = 0
         Me.radChecklisteWord.TabIndex = 3
         Me.radChecklisteWord.TabStop = True
         Me.radChecklisteWord.Text = "Word"
@@ -520,7 +520,7 @@ Partial Class KDSchnelldruck
         Me.grpIndividCheck.VorgabeKey = "KundendienstIndividChecklisteDruckArt"
         Me.grpIndividCheck.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Anwendungseinstellungen
         Me.grpIndividCheck.VorgabeSelectedValue = -1
-        Me.grpIndividCheck.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Anwender
+        Me.grpIndividCheck.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'ctlDrkeVorlageIndividCheckliste
         '
@@ -540,7 +540,7 @@ Partial Class KDSchnelldruck
         Me.cmdindivi.Location = New System.Drawing.Point(405, 62)
         Me.cmdindivi.Name = "cmdindivi"
         Me.cmdindivi.Size = New System.Drawing.Size(26, 24)
-        Me.cmdindivi.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.EvrovanNormalSize
+        Me.cmdindivi.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.cmdindivi.EvrovanClickOnEnter = False
         Me.cmdindivi.EvrovanImageKey = Nothing
         Me.cmdindivi.TabIndex = 16
@@ -567,7 +567,7 @@ Partial Class KDSchnelldruck
         Me.txtindividCheck.VorgabeInfoText = Nothing
         Me.txtindividCheck.VorgabeKey = "WordDoc_IndiCheckListe"
         Me.txtindividCheck.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Server
-        Me.txtindividCheck.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Mandant
+        Me.txtindividCheck.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'radIndividChecklisteDrke
         '
@@ -575,7 +575,7 @@ Partial Class KDSchnelldruck
         Me.radIndividChecklisteDrke.Location = New System.Drawing.Point(15, 42)
         Me.radIndividChecklisteDrke.Name = "radIndividChecklisteDrke"
         Me.radIndividChecklisteDrke.Size = New System.Drawing.Size(143, 17)
-        Me.radIndividChecklisteDrke.EvrovanRadionButtonValue = Quatero.Controls.EvrovanRadioButton.EvrovanRadionButtonValueOptions.RBSRBV1
+        Me.radIndividChecklisteDrke.EvrovanRadionButtonValue = 1
         Me.radIndividChecklisteDrke.TabIndex = 4
         Me.radIndividChecklisteDrke.TabStop = True
         Me.radIndividChecklisteDrke.Text = "Druckengine"
@@ -588,7 +588,7 @@ Partial Class KDSchnelldruck
         Me.radIndividChecklisteWord.Location = New System.Drawing.Point(15, 19)
         Me.radIndividChecklisteWord.Name = "radIndividChecklisteWord"
         Me.radIndividChecklisteWord.Size = New System.Drawing.Size(143, 17)
-        Me.radIndividChecklisteWord.EvrovanRadionButtonValue = Quatero.Controls.EvrovanRadioButton.EvrovanRadionButtonValueOptions.RBSRBV0
+        Me.radIndividChecklisteWord.EvrovanRadionButtonValue = 0
         Me.radIndividChecklisteWord.TabIndex = 3
         Me.radIndividChecklisteWord.TabStop = True
         Me.radIndividChecklisteWord.Text = "Word"
@@ -616,7 +616,7 @@ Partial Class KDSchnelldruck
         Me.chkELOÜbergabeAktiv.VorgabeInfoText = "Soll der 'ELO Übergabe' Haken im Word Stapeldruck als Standard aktiv sein."
         Me.chkELOÜbergabeAktiv.VorgabeKey = "KDWordDruckELOÜbergabeAktiv"
         Me.chkELOÜbergabeAktiv.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Server
-        Me.chkELOÜbergabeAktiv.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Anwender
+        Me.chkELOÜbergabeAktiv.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'KDSchnelldruck
         '

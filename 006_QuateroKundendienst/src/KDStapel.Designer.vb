@@ -108,7 +108,7 @@ Partial Class KDStapel
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Stapelverarbeitung
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.KundendienstExtrasEingrenzung
         Me.EvrovanFormWindowSaveOption = CType(0, Quatero.Basis.FormsCore.UtilFormWindowSaveOption)
         Me.Text = "Stapelverarbeitung"
         Me.ResumeLayout(False)

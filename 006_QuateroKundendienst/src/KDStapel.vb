@@ -36,8 +36,8 @@ Public Class KDStapel
 
         KDBaumProviderBasis.CheckKundendienstFontSizes()
 
-        trvNavigation.ImageList = Bilder.ImageListMenueImage
-        trvNavigation.Font = KDVorgabeAdrBaumText.GetVorgabeAdressBaumFontDefaultValue
+        trvNavigation.ImageList = App.Bilder.ImageListMenueImage
+        trvNavigation.Font = Adressen.Allgemein.AdrGlobaleVorgaben.GetVorgabeAdressBaumFontDefaultValue
         ' The saved name, size and style fall back to the default font set just above, so that
         ' line must run first. The result is always sized in points.
         trvNavigation.Font = New Font(RegistryStr.GetSetting(RegistrySection.Kundendienst, "KDBaumSchriftName", trvNavigation.Font.Name), _

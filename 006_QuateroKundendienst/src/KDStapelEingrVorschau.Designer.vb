@@ -232,7 +232,7 @@ Partial Class KDStapelEingrVorschau
         Me.btnStapelErstellen.Location = New System.Drawing.Point(529, 40)
         Me.btnStapelErstellen.Name = "btnStapelErstellen"
         Me.btnStapelErstellen.Size = New System.Drawing.Size(114, 32)
-        Me.btnStapelErstellen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnStapelErstellen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnStapelErstellen.EvrovanClickOnEnter = False
         Me.btnStapelErstellen.EvrovanImageKey = "OK"
         Me.btnStapelErstellen.TabIndex = 3
@@ -287,7 +287,7 @@ Partial Class KDStapelEingrVorschau
         Me.btnAnzahlErmitteln.Location = New System.Drawing.Point(226, 40)
         Me.btnAnzahlErmitteln.Name = "btnAnzahlErmitteln"
         Me.btnAnzahlErmitteln.Size = New System.Drawing.Size(123, 32)
-        Me.btnAnzahlErmitteln.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnAnzahlErmitteln.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAnzahlErmitteln.EvrovanClickOnEnter = False
         Me.btnAnzahlErmitteln.EvrovanImageKey = "Refresh"
         Me.btnAnzahlErmitteln.TabIndex = 4
@@ -412,7 +412,7 @@ Partial Class KDStapelEingrVorschau
         Me.btnDeleteFilter.Location = New System.Drawing.Point(118, 45)
         Me.btnDeleteFilter.Name = "btnDeleteFilter"
         Me.btnDeleteFilter.Size = New System.Drawing.Size(26, 24)
-        Me.btnDeleteFilter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnDeleteFilter.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnDeleteFilter.EvrovanClickOnEnter = False
         Me.btnDeleteFilter.EvrovanImageKey = "FilterLoeschen"
         Me.btnDeleteFilter.TabIndex = 22
@@ -425,7 +425,7 @@ Partial Class KDStapelEingrVorschau
         Me.btnErweitert.Location = New System.Drawing.Point(18, 45)
         Me.btnErweitert.Name = "btnErweitert"
         Me.btnErweitert.Size = New System.Drawing.Size(100, 24)
-        Me.btnErweitert.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnErweitert.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnErweitert.EvrovanClickOnEnter = False
         Me.btnErweitert.EvrovanImageKey = Nothing
         Me.btnErweitert.TabIndex = 21
@@ -1000,7 +1000,7 @@ Partial Class KDStapelEingrVorschau
         Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn504)
         Me.grdAuswahl.EvrovanDGVEditColumns = Nothing
         Me.grdAuswahl.EvrovanDGVRegistryKey = "KDStapelverarbeitung_grdAuswahl"
-        Me.grdAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.UserIndependent
+        Me.grdAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdAuswahl.EvrovanDGVStyle = True
         Me.grdAuswahl.TabIndex = 0
         '

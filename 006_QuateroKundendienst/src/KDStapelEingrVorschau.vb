@@ -35,7 +35,7 @@ Public Class KDStapelEingrVorschau
     '
     ' Hält die Option des zuletzt erstellten Stapels
     '
-    Private m_KDStapelErstellOption As KDStapelErstellenOption = KDStapelErstellenOption.Stapel
+    Private m_KDStapelErstellOption As KDStapelErstellenOption = KDStapelErstellenOption.TabelleStapel
     ''' <summary>
     ''' Holds the last result loaded by ShowData. It is Nothing until ShowData has run, and
     ''' AuswahlSpeichern saves through it.
@@ -89,31 +89,31 @@ Public Class KDStapelEingrVorschau
         If Not (m_KDStapelOption Is Nothing) Then
             ' For these two uses the matches are first counted with Anzahl, which leaves the batch
             ' as it is, and only then is the batch built.
-            If m_KDStapelOption.KDStapelVerwendungAuswahl = KDStapelVerwendung.Fälligkeiten _
-                OrElse m_KDStapelOption.KDStapelVerwendungAuswahl = KDStapelVerwendung.Anlagen Then
+            If m_KDStapelOption.KDStapelVerwendungAuswahl = KDStapelVerwendung.OffeneFälligkeiten _
+                OrElse m_KDStapelOption.KDStapelVerwendungAuswahl = KDStapelVerwendung.StapelZurAdresse Then
                 '
                 ' Die Werte speichern, aber kein Stapel ausgeben
                 '
-                KD_Arbeitsaufträge_StapelErzeugen(m_KDStapelOption.KDStapelVerwendungAuswahl _
+                KDConnect.KD_Arbeitsaufträge_StapelErzeugen(m_KDStapelOption.KDStapelVerwendungAuswahl _
                                                 , m_KDStapelOption.KDStapelFilterTypAuswahl _
                                                 , m_KDStapelOption.KDStapelFilterFälligTypAuswahl _
                                                 , m_KDStapelOption.KDStapelFilter _
                                                 , False _
-                                                , KDStapelErstellenOption.Anzahl)
+                                                , KDStapelErstellenOption.TabelleAnzahl)
                 '
                 ' Anzahl ermitteln
                 '
-                Dim NeueAnzahl As Integer = KDConnect.KD_GetArbeitsaufträgeStapelAnzahl(KDStapelErstellenOption.Anzahl, False, False)
+                Dim NeueAnzahl As Integer = KDConnect.KD_GetArbeitsaufträgeStapelAnzahl(KDStapelErstellenOption.TabelleAnzahl, False, False)
 
                 '
                 ' Message!...
                 '
-                m_KDStapelErstellOption = KDStapelErstellenOption.Stapel
+                m_KDStapelErstellOption = KDStapelErstellenOption.TabelleStapel
                 Dim EinheitStr As String
                 Select Case m_KDStapelOption.KDStapelVerwendungAuswahl
-                    Case KDStapelVerwendung.Fälligkeiten
+                    Case KDStapelVerwendung.OffeneFälligkeiten
                         EinheitStr = "offene Fälligkeiten"
-                    Case KDStapelVerwendung.Anlagen
+                    Case KDStapelVerwendung.StapelZurAdresse
                         EinheitStr = "Anlagen"
                     Case Else
                         EinheitStr = "Datensätze"
@@ -127,12 +127,12 @@ Public Class KDStapelEingrVorschau
                     If EvrovanMsgBox.Show(NeueAnzahl & " " & EinheitStr & " gefunden." _
                         & Chr(13) & Chr(10) _
                         & AnzVorh & " Datensätze im Stapel werden überschrieben!", _
-                        CType(EvrovanMsgBoxStyle.vbYesNo _
-                        Or EvrovanMsgBoxStyle.vbDefaultButton2 _
-                        Or EvrovanMsgBoxStyle.vbQuestion, EvrovanMsgBoxStyle), _
+                        CType(EvrovanMsgBoxStyle.ButtonYesNo _
+                        Or EvrovanMsgBoxStyle.DefaultButtonNo _
+                        Or EvrovanMsgBoxStyle.PictureExclamation, EvrovanMsgBoxStyle), _
                         "Stapel erstellen", "Abbrechen", _
                         "KDStapelErstellen", "FrageÜberschreiben", _
-                        "Kundendienst Stapel") = EvrovanMsgBoxResult.vbYes Then
+                        "Kundendienst Stapel") = EvrovanMsgBoxResult.EvrovanYes Then
                         '
                         ' Die Werte speichern, mit Stapel ausgeben
                         '
@@ -141,9 +141,9 @@ Public Class KDStapelEingrVorschau
                                                                       , m_KDStapelOption.KDStapelFilterFälligTypAuswahl _
                                                                       , m_KDStapelOption.KDStapelFilter _
                                                                       , False _
-                                                                      , KDStapelErstellenOption.Stapel)
+                                                                      , KDStapelErstellenOption.TabelleStapel)
                         ' Re-read so the tab and the label show the size of the rebuilt batch.
-                        AnzVorh = KDConnect.KD_GetArbeitsaufträgeStapelAnzahl(KDStapelErstellenOption.Stapel, False, False)
+                        AnzVorh = KDConnect.KD_GetArbeitsaufträgeStapelAnzahl(KDStapelErstellenOption.TabelleStapel, False, False)
                         NeuStapel = True
                     End If
                 Else
@@ -155,8 +155,8 @@ Public Class KDStapelEingrVorschau
                                                                   , m_KDStapelOption.KDStapelFilterFälligTypAuswahl _
                                                                   , m_KDStapelOption.KDStapelFilter _
                                                                   , False _
-                                                                  , KDStapelErstellenOption.Stapel)
-                    AnzVorh = KDConnect.KD_GetArbeitsaufträgeStapelAnzahl(KDStapelErstellenOption.Stapel, False, False)
+                                                                  , KDStapelErstellenOption.TabelleStapel)
+                    AnzVorh = KDConnect.KD_GetArbeitsaufträgeStapelAnzahl(KDStapelErstellenOption.TabelleStapel, False, False)
                     NeuStapel = True
 
                 End If
@@ -165,22 +165,22 @@ Public Class KDStapelEingrVorschau
                 '
                 ' Cleanup NeuStapel, weil für LoadFormular
                 '
-                m_KDStapelOption.KDStapelVerwendungAuswahl = KDStapelVerwendung.EingrenzForm
+                m_KDStapelOption.KDStapelVerwendungAuswahl = KDStapelVerwendung.Eingrenzung
 
-            ElseIf m_KDStapelOption.KDStapelVerwendungAuswahl = KDStapelVerwendung.Regie Then
+            ElseIf m_KDStapelOption.KDStapelVerwendungAuswahl = KDStapelVerwendung.RegieÜbergabe Then
                 '
                 ' Die Werte im Stapel aufnehmen
                 '
                 KDConnect.KD_Arbeitsaufträge_StapelErzeugenRegieÜbergabe(m_KDStapelOption.KDStapelFilter.RegieVorgangsNr)
                 ' From here on ShowData and the counts work on the Regie batch.
-                AnzVorh = KDConnect.KD_GetArbeitsaufträgeStapelAnzahl(KDStapelErstellenOption.Regie, False, False)
-                m_KDStapelErstellOption = KDStapelErstellenOption.Regie
+                AnzVorh = KDConnect.KD_GetArbeitsaufträgeStapelAnzahl(KDStapelErstellenOption.TabelleÜbergabe, False, False)
+                m_KDStapelErstellOption = KDStapelErstellenOption.TabelleÜbergabe
                 ' Forces a refresh even when the grid still holds rows from an earlier batch.
                 NeuStapel = True
                 '
                 ' Cleanup, NeuStapel wurde oben gesetzt
                 '
-                m_KDStapelOption.KDStapelVerwendungAuswahl = KDStapelVerwendung.EingrenzForm
+                m_KDStapelOption.KDStapelVerwendungAuswahl = KDStapelVerwendung.Eingrenzung
 
             End If
             '
@@ -245,7 +245,7 @@ Public Class KDStapelEingrVorschau
         '
         ' LoadFeldCombo
         '
-        cmb.DataSource = SqlConnector.GetData( _
+        cmb.DataSource = Allgemein.KDConnect.SqlConnector.GetData( _
             "SELECT COLUMN_NAME As Feldname FROM INFORMATION_SCHEMA.COLUMNS " _
             & "WHERE TABLE_NAME='KD_Temp_AdressenArbeitsaufträge' " _
             & "AND COLUMN_NAME<>'RechnerID' " _
@@ -302,7 +302,7 @@ Public Class KDStapelEingrVorschau
             ' 
             ' die Daten ermitteln. Diese sind schon schon die Überschreibungen enthalten.
             '
-            SqlRe = KDConnect.KD_GetArbeitsaufträgeStapel(m_KDStapelErstellOption, False, Nothing, KDStapelÜbergebenOption.Alle)
+            SqlRe = KDConnect.KD_GetArbeitsaufträgeStapel(m_KDStapelErstellOption, False, Nothing, KDStapelÜbergebenOption.Egal)
             bs.DataSource = SqlRe.DataTable
             '
             ' GridviewOptionen setzen, intern setzt SetColumnFormat bereits den Style der Column.
@@ -339,9 +339,9 @@ Public Class KDStapelEingrVorschau
                 '
                 ' Daten- und Ziffergeformatete Spalten setzen
                 '
-                grdAuswahl.SetColumnFormat("UserDef11", EvrovanDataGridViewColumnFormat.SaveShortDate)
-                grdAuswahl.SetColumnFormat("UserDef12", EvrovanDataGridViewColumnFormat.SaveShortDate)
-                grdAuswahl.SetColumnFormat("Auswahl", EvrovanDataGridViewColumnFormat.Boolean)
+                grdAuswahl.SetColumnFormat("UserDef11", EvrovanDataGridViewColumnFormat.Datum)
+                grdAuswahl.SetColumnFormat("UserDef12", EvrovanDataGridViewColumnFormat.Datum)
+                grdAuswahl.SetColumnFormat("Auswahl", EvrovanDataGridViewColumnFormat.AuswahlFeld)
                 '
                 ' Ausrichtung und Sortierung der Spalten
                 '
@@ -439,11 +439,11 @@ Public Class KDStapelEingrVorschau
     End Sub
 
     Private Sub btnAnzahlErmitteln_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAnzahlErmitteln.Click
-        StapelErstellen(KDStapelErstellenOption.Anzahl)
+        StapelErstellen(KDStapelErstellenOption.TabelleAnzahl)
     End Sub
 
     Private Sub btnStapelErstellen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnStapelErstellen.Click
-        StapelErstellen(KDStapelErstellenOption.Stapel)
+        StapelErstellen(KDStapelErstellenOption.TabelleStapel)
     End Sub
 
     '
@@ -457,11 +457,11 @@ Public Class KDStapelEingrVorschau
             ' or GetFilter throws and the error box is shown.
             Dim KDStpFilterForm As IKDStapelEingrForm = CType(FormHolderEingrenzung.SubForm, IKDStapelEingrForm)
             Dim KDFilter As KDEingrFilter = KDStpFilterForm.GetFilter()
-            Dim FilterTyp As KDStapelFilterTyp = KDStapelFilterTyp.Wartung
+            Dim FilterTyp As KDStapelFilterTyp = KDStapelFilterTyp.WartungsAufträgeNachFälligkeit
 
             ' A count never passes True here; a build passes whether "an bestehenden Stapel
             ' anhängen" is checked.
-            Dim ProtokollierungOK As Boolean = CBool(IIf(StapelErstellOption = KDStapelErstellenOption.Anzahl, False, radStapelAnhängen.Checked))
+            Dim ProtokollierungOK As Boolean = CBool(IIf(StapelErstellOption = KDStapelErstellenOption.TabelleAnzahl, False, radStapelAnhängen.Checked))
 
             '
             ' Eventuell die erweiterter Eingrenzung setzen!
@@ -479,9 +479,9 @@ Public Class KDStapelEingrVorschau
                 ' checked, because only the option records the radio choice.
                 FilterTyp = m_KDStapelOption.KDStapelFilterTypAuswahl
             End If
-            KDConnect.KD_Arbeitsaufträge_StapelErzeugen(KDStapelVerwendung.EingrenzForm _
+            KDConnect.KD_Arbeitsaufträge_StapelErzeugen(KDStapelVerwendung.Eingrenzung _
                                                             , FilterTyp _
-                                                            , Quatero.Kundendienst.Allgemein.KDStapelProvider.KDStapelFilterFälligTyp.Wartung _
+                                                            , Quatero.Kundendienst.Allgemein.KDStapelProvider.KDStapelFilterFälligTyp.NurWartung _
                                                             , KDFilter _
                                                             , ProtokollierungOK _
                                                             , StapelErstellOption)
@@ -491,7 +491,7 @@ Public Class KDStapelEingrVorschau
             '
             ' Ansicht anzeigen!
             '
-            If StapelErstellOption = KDStapelErstellenOption.Stapel Then
+            If StapelErstellOption = KDStapelErstellenOption.TabelleStapel Then
                 ' Clears the last count, which no longer matches the batch just built.
                 lblAnzDatensätzeGefunden.Text = "0"
                 If tabCtl.SelectedTab.Equals(TabStapel) Then
@@ -502,9 +502,9 @@ Public Class KDStapelEingrVorschau
                     tabCtl.SelectedTab = TabStapel
                     ShowData(True)
                 End If
-            ElseIf StapelErstellOption = KDStapelErstellenOption.Anzahl Then
+            ElseIf StapelErstellOption = KDStapelErstellenOption.TabelleAnzahl Then
                 ' Shows the size of the count set built just above.
-                lblAnzDatensätzeGefunden.Text = UtilString.NZ(KDConnect.KD_GetArbeitsaufträgeStapelAnzahl(KDStapelErstellenOption.Anzahl, False, False))
+                lblAnzDatensätzeGefunden.Text = UtilString.NZ(KDConnect.KD_GetArbeitsaufträgeStapelAnzahl(KDStapelErstellenOption.TabelleAnzahl, False, False))
             End If
         Catch ex As Exception
             EvrovanErrorBox.Show("KDStapelEingrVorschau", "btnStapelErstellen_Click", _
@@ -570,9 +570,9 @@ Public Class KDStapelEingrVorschau
         End If
         ' Anything but "ASC", including no selection, gives descending order.
         If UtilString.NZ(cmbSortierrichtung.SelectedValue) = "ASC" Then
-            srtView.SortRichtung = KDDruckProviderBasis.DruckSortierung.SortRichtungOption.Aufsteigend
+            srtView.SortRichtung = KDDruckProviderBasis.DruckSortierung.SortRichtungOption.ASC
         Else
-            srtView.SortRichtung = KDDruckProviderBasis.DruckSortierung.SortRichtungOption.Absteigend
+            srtView.SortRichtung = KDDruckProviderBasis.DruckSortierung.SortRichtungOption.DESC
         End If
         Return srtView
     End Function
@@ -581,31 +581,31 @@ Public Class KDStapelEingrVorschau
 
     Private Sub radTypFilternAusstattung_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radTypFilternAusstattung.CheckedChanged
         If m_IsInit = False Then
-            ShowEingrenzForm(KDStapelFilterTyp.Ausstattung)
+            ShowEingrenzForm(KDStapelFilterTyp.FilternNachAusstattung)
         End If
     End Sub
 
     Private Sub radTypFilternNachVerträge_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radTypFilternNachVerträge.CheckedChanged
         If m_IsInit = False Then
-            ShowEingrenzForm(KDStapelFilterTyp.Vertrag)
+            ShowEingrenzForm(KDStapelFilterTyp.FilternNachVerträge)
         End If
     End Sub
 
     Private Sub radTypWartungsaufträgeFälligkeit_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radTypWartungsaufträgeFälligkeit.CheckedChanged
         If m_IsInit = False Then
-            ShowEingrenzForm(KDStapelFilterTyp.Wartung)
+            ShowEingrenzForm(KDStapelFilterTyp.WartungsAufträgeNachFälligkeit)
         End If
     End Sub
 
     Private Sub radTypWartungsAufträgeSelektion_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radTypWartungsAufträgeSelektion.CheckedChanged
         If m_IsInit = False Then
-            ShowEingrenzForm(KDStapelFilterTyp.Selektion)
+            ShowEingrenzForm(KDStapelFilterTyp.WartungsAufträgeNachSelektion)
         End If
     End Sub
 
     Private Sub radTypWartungsRechnungenFälligkeit_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radTypWartungsRechnungenFälligkeit.CheckedChanged
         If m_IsInit = False Then
-            ShowEingrenzForm(KDStapelFilterTyp.WartungAbrechnung)
+            ShowEingrenzForm(KDStapelFilterTyp.WartungsRechnungenNachFälligkeit)
         End If
     End Sub
 
@@ -621,13 +621,13 @@ Public Class KDStapelEingrVorschau
         ' Filterform ermitteln
         '
         Select Case FilterTyp
-            Case KDStapelFilterTyp.Ausstattung
+            Case KDStapelFilterTyp.FilternNachAusstattung
                 ' The subform is replaced only when its type differs, so values already entered
                 ' survive a reselect.
                 If FormHolderEingrenzung.SubForm Is Nothing OrElse Not (TypeOf (FormHolderEingrenzung.SubForm) Is KDStapelEingrenzungAusstattung) Then
                     KDFilter = New KDStapelEingrenzungAusstattung()
                 End If
-            Case KDStapelFilterTyp.Selektion
+            Case KDStapelFilterTyp.WartungsAufträgeNachSelektion
                 If FormHolderEingrenzung.SubForm Is Nothing OrElse Not (TypeOf (FormHolderEingrenzung.SubForm) Is KDStapelEingrenzung) Then
                     Dim KDFilterX As New KDStapelEingrenzung
                     If Not (m_KDStapelOption Is Nothing) Then
@@ -641,11 +641,11 @@ Public Class KDStapelEingrVorschau
                 End If
             ' Both due-date types share one subform, so switching between them keeps the entered
             ' limits.
-            Case KDStapelFilterTyp.Wartung, KDStapelFilterTyp.WartungAbrechnung
+            Case KDStapelFilterTyp.WartungsAufträgeNachFälligkeit, KDStapelFilterTyp.WartungsRechnungenNachFälligkeit
                 If FormHolderEingrenzung.SubForm Is Nothing OrElse Not (TypeOf (FormHolderEingrenzung.SubForm) Is KDStapelEingrenzungFälligkeit) Then
                     KDFilter = New KDStapelEingrenzungFälligkeit()
                 End If
-            Case KDStapelFilterTyp.Vertrag
+            Case KDStapelFilterTyp.FilternNachVerträge
                 If FormHolderEingrenzung.SubForm Is Nothing OrElse Not (TypeOf (FormHolderEingrenzung.SubForm) Is KDStapelEingrenzungVerträge) Then
                     KDFilter = New KDStapelEingrenzungVerträge()
                 End If

@@ -135,7 +135,7 @@ Partial Class KDStapelEingrenzung
         Me.txtStraßeVon.EvrovanDataBoundProzentBox = False
         Me.txtStraßeVon.EvrovanFormatEnabled = False
         Me.txtStraßeVon.EvrovanFormatString = "#,##0.00"
-        Me.txtStraßeVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.doubleType
+        Me.txtStraßeVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtStraßeVon.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtStraßeVon.EvrovanOnFocusTextSelected = False
         Me.txtStraßeVon.EvrovanProzentAusgabeAktivieren = False
@@ -152,7 +152,7 @@ Partial Class KDStapelEingrenzung
         Me.txtStraßeBis.EvrovanDataBoundProzentBox = False
         Me.txtStraßeBis.EvrovanFormatEnabled = False
         Me.txtStraßeBis.EvrovanFormatString = "#,##0.00"
-        Me.txtStraßeBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.doubleType
+        Me.txtStraßeBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtStraßeBis.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtStraßeBis.EvrovanOnFocusTextSelected = False
         Me.txtStraßeBis.EvrovanProzentAusgabeAktivieren = False
@@ -169,7 +169,7 @@ Partial Class KDStapelEingrenzung
         Me.txtPLZBis.EvrovanDataBoundProzentBox = False
         Me.txtPLZBis.EvrovanFormatEnabled = False
         Me.txtPLZBis.EvrovanFormatString = "#,##0.00"
-        Me.txtPLZBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.doubleType
+        Me.txtPLZBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtPLZBis.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtPLZBis.EvrovanOnFocusTextSelected = False
         Me.txtPLZBis.EvrovanProzentAusgabeAktivieren = False
@@ -186,7 +186,7 @@ Partial Class KDStapelEingrenzung
         Me.txtPLZVon.EvrovanDataBoundProzentBox = False
         Me.txtPLZVon.EvrovanFormatEnabled = False
         Me.txtPLZVon.EvrovanFormatString = "#,##0.00"
-        Me.txtPLZVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.doubleType
+        Me.txtPLZVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtPLZVon.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtPLZVon.EvrovanOnFocusTextSelected = False
         Me.txtPLZVon.EvrovanProzentAusgabeAktivieren = False
@@ -221,7 +221,7 @@ Partial Class KDStapelEingrenzung
         Me.txtOrt.EvrovanDataBoundProzentBox = False
         Me.txtOrt.EvrovanFormatEnabled = False
         Me.txtOrt.EvrovanFormatString = "#,##0.00"
-        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.doubleType
+        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtOrt.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtOrt.EvrovanOnFocusTextSelected = False
         Me.txtOrt.EvrovanProzentAusgabeAktivieren = False
@@ -265,7 +265,7 @@ Partial Class KDStapelEingrenzung
         Me.txtSelektion.EvrovanDataBoundProzentBox = False
         Me.txtSelektion.EvrovanFormatEnabled = False
         Me.txtSelektion.EvrovanFormatString = "#,##0.00"
-        Me.txtSelektion.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.doubleType
+        Me.txtSelektion.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSelektion.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSelektion.EvrovanOnFocusTextSelected = False
         Me.txtSelektion.EvrovanProzentAusgabeAktivieren = False
@@ -281,7 +281,7 @@ Partial Class KDStapelEingrenzung
         Me.txtBemerkung.EvrovanDataBoundProzentBox = False
         Me.txtBemerkung.EvrovanFormatEnabled = False
         Me.txtBemerkung.EvrovanFormatString = "#,##0.00"
-        Me.txtBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.doubleType
+        Me.txtBemerkung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBemerkung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBemerkung.EvrovanOnFocusTextSelected = False
         Me.txtBemerkung.EvrovanProzentAusgabeAktivieren = False

@@ -260,7 +260,7 @@ Public Class KDStapelEingrenzung
             ' in its Feldname.
             EingrenzFelder.FilterFeldUserDefNummer = Basis.Datentypen.UtilInt.NZ(cmbSelektion.SelectedValue)
             EingrenzFelder.FilterVergleichMit = Basis.Datentypen.UtilString.NZ(txtSelektion.Text)
-            EingrenzFelder.FilterVergleich = AdrEingrenzFilterVergleichOption.Beinhaltet
+            EingrenzFelder.FilterVergleich = AdrEingrenzFilterVergleichOption.Enthält
             nFilter.Selektion = EingrenzFelder
         End If
 

@@ -54,7 +54,7 @@ Partial Class KDStapelExport
 		Me.btnCFGFolder.Location = New System.Drawing.Point(277, 26)
 		Me.btnCFGFolder.Name = "btnCFGFolder"
 		Me.btnCFGFolder.Size = New System.Drawing.Size(26, 24)
-		Me.btnCFGFolder.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SizeMiddle
+		Me.btnCFGFolder.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
 		Me.btnCFGFolder.EvrovanClickOnEnter = False
 		Me.btnCFGFolder.EvrovanImageKey = "OpenFolder"
 		Me.btnCFGFolder.TabIndex = 15
@@ -79,7 +79,7 @@ Partial Class KDStapelExport
 		Me.btnExport.Location = New System.Drawing.Point(198, 54)
 		Me.btnExport.Name = "btnExport"
 		Me.btnExport.Size = New System.Drawing.Size(105, 32)
-		Me.btnExport.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SizeBig
+		Me.btnExport.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
 		Me.btnExport.EvrovanClickOnEnter = False
 		Me.btnExport.EvrovanImageKey = "OK"
 		Me.btnExport.TabIndex = 13
@@ -117,7 +117,7 @@ Partial Class KDStapelExport
 		Me.btnExcelExport.Location = New System.Drawing.Point(12, 19)
 		Me.btnExcelExport.Name = "btnExcelExport"
 		Me.btnExcelExport.Size = New System.Drawing.Size(105, 32)
-		Me.btnExcelExport.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SizeBig
+		Me.btnExcelExport.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
 		Me.btnExcelExport.EvrovanClickOnEnter = False
 		Me.btnExcelExport.EvrovanImageKey = "Excel"
 		Me.btnExcelExport.TabIndex = 14

@@ -101,32 +101,32 @@ Public Class KDStapelExport
 		If xlCon.CheckExcel Then
 
 			' Alle Textboxen als text ausgeben
-			feldConFormat = New Basis.ExcelConFeldFormat("KdNr", "", UtilDatentyp.CString)
+			feldConFormat = New Basis.ExcelConFeldFormat("KdNr", "", UtilDatentyp.TypString)
 			conFeldFormatColl.Add(feldConFormat)
 
-			feldConFormat = New Basis.ExcelConFeldFormat("PLZ", "", UtilDatentyp.CString)
+			feldConFormat = New Basis.ExcelConFeldFormat("PLZ", "", UtilDatentyp.TypString)
 			conFeldFormatColl.Add(feldConFormat)
 
-			feldConFormat = New Basis.ExcelConFeldFormat("Userdef11", "dd.MM.yyyy", UtilDatentyp.CDate)
+			feldConFormat = New Basis.ExcelConFeldFormat("Userdef11", "dd.MM.yyyy", UtilDatentyp.TypDate)
 			conFeldFormatColl.Add(feldConFormat)
 
-			feldConFormat = New Basis.ExcelConFeldFormat("Userdef12", "dd.MM.yyyy", UtilDatentyp.CDate)
+			feldConFormat = New Basis.ExcelConFeldFormat("Userdef12", "dd.MM.yyyy", UtilDatentyp.TypDate)
 			conFeldFormatColl.Add(feldConFormat)
 
-			feldConFormat = New Basis.ExcelConFeldFormat("Fälligkeit", "dd.MM.yyyy", UtilDatentyp.CDate)
+			feldConFormat = New Basis.ExcelConFeldFormat("Fälligkeit", "dd.MM.yyyy", UtilDatentyp.TypDate)
 			conFeldFormatColl.Add(feldConFormat)
 
 
-			feldConFormat = New Basis.ExcelConFeldFormat("Neue_Fälligkeit", "dd.MM.yyyy", UtilDatentyp.CDate)
+			feldConFormat = New Basis.ExcelConFeldFormat("Neue_Fälligkeit", "dd.MM.yyyy", UtilDatentyp.TypDate)
 			conFeldFormatColl.Add(feldConFormat)
 
-			feldConFormat = New Basis.ExcelConFeldFormat("VertragsAbschluss", "dd.MM.yyyy", UtilDatentyp.CDate)
+			feldConFormat = New Basis.ExcelConFeldFormat("VertragsAbschluss", "dd.MM.yyyy", UtilDatentyp.TypDate)
 			conFeldFormatColl.Add(feldConFormat)
 
-			feldConFormat = New Basis.ExcelConFeldFormat("VertragsEnde", "dd.MM.yyyy", UtilDatentyp.CDate)
+			feldConFormat = New Basis.ExcelConFeldFormat("VertragsEnde", "dd.MM.yyyy", UtilDatentyp.TypDate)
 			conFeldFormatColl.Add(feldConFormat)
 
-			feldConFormat = New Basis.ExcelConFeldFormat("PlanDauer", "", UtilDatentyp.CInteger)
+			feldConFormat = New Basis.ExcelConFeldFormat("PlanDauer", "", UtilDatentyp.TypInteger)
 			conFeldFormatColl.Add(feldConFormat)
 
 			' Formats must be set before NewWorkbook and Export.
@@ -134,7 +134,7 @@ Public Class KDStapelExport
 
 			xlCon.NewWorkbook()
 
-			xlCon.InvisibleColsColl = selForm.grdAuswahl.GetInVisibleColumnNames(Quatero.Controls.EvrovanDataGridViewGetColumnNamesResult.SubtotalColsGrid)
+			xlCon.InvisibleColsColl = selForm.grdAuswahl.GetInVisibleColumnNames(Quatero.Controls.EvrovanDataGridViewGetColumnNamesResult.Name)
 			' bs.DataSource must be a DataTable, or CType throws.
 			xlCon.Export(CType(selForm.bs.DataSource, DataTable), True)
 			xlCon.Show()

@@ -47,7 +47,7 @@ Partial Class KDStapelFälligkeiten
         Me.btnWartungRechnungBearbeiten.Location = New System.Drawing.Point(284, 57)
         Me.btnWartungRechnungBearbeiten.Name = "btnWartungRechnungBearbeiten"
         Me.btnWartungRechnungBearbeiten.Size = New System.Drawing.Size(232, 32)
-        Me.btnWartungRechnungBearbeiten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnWartungRechnungBearbeiten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnWartungRechnungBearbeiten.EvrovanClickOnEnter = False
         Me.btnWartungRechnungBearbeiten.EvrovanImageKey = ""
         Me.btnWartungRechnungBearbeiten.TabIndex = 8
@@ -63,7 +63,7 @@ Partial Class KDStapelFälligkeiten
         Me.btnFälligkeitenBearbeiten.Location = New System.Drawing.Point(284, 19)
         Me.btnFälligkeitenBearbeiten.Name = "btnFälligkeitenBearbeiten"
         Me.btnFälligkeitenBearbeiten.Size = New System.Drawing.Size(232, 32)
-        Me.btnFälligkeitenBearbeiten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnFälligkeitenBearbeiten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnFälligkeitenBearbeiten.EvrovanClickOnEnter = False
         Me.btnFälligkeitenBearbeiten.EvrovanImageKey = "Datentransfer"
         Me.btnFälligkeitenBearbeiten.TabIndex = 7

@@ -68,7 +68,7 @@ Public Class KDStapelFälligkeiten
             ' The log entry is written before the update runs and uses the count taken above, not
             ' EinträgeChanged.
             Dim strMsg As String = String.Format("Es wurde bei {0} Datensätze das Feld 'Wartung und/oder Rechnung' verändert.", DatensatzAnzahl)
-            Quatero.Basis.ProgLog.Anlegen(Quatero.Basis.ProgLog.EvrovanModul.Kundendienst, strMsg, Quatero.Basis.ProgLog.Wichtigkeit.Normal)
+            Quatero.Basis.ProgLog.Anlegen(Quatero.Basis.ProgLog.EvrovanModul.Kundendienst, strMsg, Quatero.Basis.ProgLog.Wichtigkeit.unkritisch)
 
             Dim EinträgeChanged As Integer
             ' The changed count is shown only when this call returns True.

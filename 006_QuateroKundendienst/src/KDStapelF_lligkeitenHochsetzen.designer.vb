@@ -119,7 +119,7 @@ Partial Class KDStapelFälligkeitenHochsetzen
         Me.btnFälligkeitAlleSetzen.Location = New System.Drawing.Point(276, 264)
         Me.btnFälligkeitAlleSetzen.Name = "btnFälligkeitAlleSetzen"
         Me.btnFälligkeitAlleSetzen.Size = New System.Drawing.Size(194, 24)
-        Me.btnFälligkeitAlleSetzen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.[Default]
+        Me.btnFälligkeitAlleSetzen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnFälligkeitAlleSetzen.EvrovanClickOnEnter = False
         Me.btnFälligkeitAlleSetzen.EvrovanImageKey = Nothing
         Me.btnFälligkeitAlleSetzen.TabIndex = 59
@@ -134,7 +134,7 @@ Partial Class KDStapelFälligkeitenHochsetzen
         Me.btnFälligNeuDatumAuswählen.Location = New System.Drawing.Point(244, 264)
         Me.btnFälligNeuDatumAuswählen.Name = "btnFälligNeuDatumAuswählen"
         Me.btnFälligNeuDatumAuswählen.Size = New System.Drawing.Size(26, 24)
-        Me.btnFälligNeuDatumAuswählen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.ButtonSmall
+        Me.btnFälligNeuDatumAuswählen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnFälligNeuDatumAuswählen.EvrovanClickOnEnter = False
         Me.btnFälligNeuDatumAuswählen.EvrovanImageKey = "Kalender"
         Me.btnFälligNeuDatumAuswählen.TabIndex = 58
@@ -327,7 +327,7 @@ Partial Class KDStapelFälligkeitenHochsetzen
         Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn25)
         Me.grdAuswahl.EvrovanDGVEditColumns = Nothing
         Me.grdAuswahl.EvrovanDGVRegistryKey = "KDStapelFälligkeitenHochsetzen_grdAuswahl"
-        Me.grdAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Custom
+        Me.grdAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdAuswahl.EvrovanDGVStyle = True
         Me.grdAuswahl.TabIndex = 12
         Me.grdAuswahl.TabStop = False
@@ -339,7 +339,7 @@ Partial Class KDStapelFälligkeitenHochsetzen
         Me.btnNichtHochsetzen.Location = New System.Drawing.Point(602, 319)
         Me.btnNichtHochsetzen.Name = "btnNichtHochsetzen"
         Me.btnNichtHochsetzen.Size = New System.Drawing.Size(105, 32)
-        Me.btnNichtHochsetzen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.[Default]
+        Me.btnNichtHochsetzen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnNichtHochsetzen.EvrovanClickOnEnter = False
         Me.btnNichtHochsetzen.EvrovanImageKey = Nothing
         Me.btnNichtHochsetzen.TabIndex = 0
@@ -354,7 +354,7 @@ Partial Class KDStapelFälligkeitenHochsetzen
         Me.btnHochsetzen.Location = New System.Drawing.Point(482, 319)
         Me.btnHochsetzen.Name = "btnHochsetzen"
         Me.btnHochsetzen.Size = New System.Drawing.Size(105, 32)
-        Me.btnHochsetzen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.[Default]
+        Me.btnHochsetzen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnHochsetzen.EvrovanClickOnEnter = False
         Me.btnHochsetzen.EvrovanImageKey = Nothing
         Me.btnHochsetzen.TabIndex = 6
@@ -545,7 +545,7 @@ Partial Class KDStapelFälligkeitenHochsetzen
         Me.Name = "KDStapelFälligkeitenHochsetzen"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.PositionOnly
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPosition
         Me.Text = "Kundendienst Fälligkeiten hochsetzen?"
         Me.EvrovanGroupBox1.ResumeLayout(False)
         Me.EvrovanGroupBox1.PerformLayout()

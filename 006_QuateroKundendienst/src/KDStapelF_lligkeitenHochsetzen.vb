@@ -14,7 +14,7 @@ Public Class KDStapelFälligkeitenHochsetzen
     End Enum
 
     Dim SqlRe As SqlConnectResult
-    Private _KDStapelErstellOption As KDStapelErstellenOption = KDStapelErstellenOption.Mit_AbWiedervorlage
+    Private _KDStapelErstellOption As KDStapelErstellenOption = KDStapelErstellenOption.TabelleStapel
     Private _KalenderImage As Image
 
     Public Sub New()
@@ -171,7 +171,7 @@ Public Class KDStapelFälligkeitenHochsetzen
         ' An empty or unreadable date field falls back to 12/31/1899, and the confirmation shows
         ' that date before any row is changed.
         Dim fälligDatum As Date = UtilDate.NZ(txtFälligNeuDatum.Text, #12/31/1899#)
-        If EvrovanMsgBox.Show($"Sollen wirklich alle Fälligkeiten auf den '{fälligDatum.ToShortDateString}' gesetzt werden?", EvrovanMsgBoxStyle.YesNo, "Datum setzen", "Abbrechen", "Kundendienst - Fälligkeiten setzen") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show($"Sollen wirklich alle Fälligkeiten auf den '{fälligDatum.ToShortDateString}' gesetzt werden?", EvrovanMsgBoxStyle.ButtonYesNo, "Datum setzen", "Abbrechen", "Kundendienst - Fälligkeiten setzen") = EvrovanMsgBoxResult.EvrovanYes Then
             Me.Cursor = Cursors.WaitCursor
             ' This writes to the DataTable rows directly; nothing is saved until Hochsetzen runs
             ' AuswahlSpeichern.

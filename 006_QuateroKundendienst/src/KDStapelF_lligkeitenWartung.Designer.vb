@@ -43,7 +43,7 @@ Partial Class KDStapelFälligkeitenWartung
         Me.btnAbbrechen.Location = New System.Drawing.Point(220, 136)
         Me.btnAbbrechen.Name = "btnAbbrechen"
         Me.btnAbbrechen.Size = New System.Drawing.Size(105, 32)
-        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAbbrechen.EvrovanClickOnEnter = False
         Me.btnAbbrechen.EvrovanImageKey = Nothing
         Me.btnAbbrechen.TabIndex = 7
@@ -58,7 +58,7 @@ Partial Class KDStapelFälligkeitenWartung
         Me.btnEintragen.Location = New System.Drawing.Point(109, 136)
         Me.btnEintragen.Name = "btnEintragen"
         Me.btnEintragen.Size = New System.Drawing.Size(105, 32)
-        Me.btnEintragen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnEintragen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnEintragen.EvrovanClickOnEnter = False
         Me.btnEintragen.EvrovanImageKey = Nothing
         Me.btnEintragen.TabIndex = 8

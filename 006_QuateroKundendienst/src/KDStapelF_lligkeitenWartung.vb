@@ -27,7 +27,7 @@ Public Class KDStapelFälligkeitenWartung
 #Region "Membervariables"
 
     'option given from call
-    Private _KDStapelErstellOption As KDStapelProvider.KDStapelErstellenOption = KDStapelProvider.KDStapelErstellenOption.nurAuftragsAnzahlen
+    Private _KDStapelErstellOption As KDStapelProvider.KDStapelErstellenOption = KDStapelProvider.KDStapelErstellenOption.TabelleAnzahl
 
 #End Region
 
@@ -102,7 +102,7 @@ Public Class KDStapelFälligkeitenWartung
             Exit Sub
         End If
 
-        If EvrovanMsgBox.Show(String.Format("Soll wirklich bei allen {0} Stapelsätzen der Wert {1} verändert werden?", AnzahlStapelSätze, FälligkeitenWartungRechnung), EvrovanMsgBoxStyle.YesNoButtons, "Eintragen", "Abbrechen", "Kundendienst - Wartung/Rechnung eintragen") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show(String.Format("Soll wirklich bei allen {0} Stapelsätzen der Wert {1} verändert werden?", AnzahlStapelSätze, FälligkeitenWartungRechnung), EvrovanMsgBoxStyle.ButtonYesNo, "Eintragen", "Abbrechen", "Kundendienst - Wartung/Rechnung eintragen") = EvrovanMsgBoxResult.EvrovanYes Then
 
             ' ResultOptionen stays Nothing unless the user confirms, so callers should read it
             ' only after DialogResult.OK.

@@ -41,10 +41,10 @@ Public Class KDStapelListen
         Dim nKDListeFormularNr As Integer
         Dim nArbeitsauftragsbelegFormularNr As String
 
-        If Not m_KDStapelOption Is Nothing AndAlso m_KDStapelOption.KDStapelVerwendungAuswahl = KDStapelProvider.KDStapelVerwendung.StapelListe Then
+        If Not m_KDStapelOption Is Nothing AndAlso m_KDStapelOption.KDStapelVerwendungAuswahl = KDStapelProvider.KDStapelVerwendung.RegieÜbergabe Then
             ' A return delivery uses the RMS form number. Every other Regie type, including the
             ' fallback with no Regie operation number, uses the KD form.
-            If GetAktuelleRegieVorgangsArt() = RegieAuftrag.RegieArten.Rücklieferung Then
+            If GetAktuelleRegieVorgangsArt() = RegieDaten.RegieAuftrag.RegieArten.Gutschrift Then
                 nArbeitsauftragsbelegFormularNr = CStr(DE_FormNr_RegieArbeitsbeleg_RMS)
                 nKDListeFormularNr = DE_FormNr_RegieArbeitsbeleg_RMS
             Else
@@ -152,7 +152,7 @@ Public Class KDStapelListen
 
             'Daten an die Regie senden
             Dim nRegieProvider As New KDRegieProvider
-            nRegieProvider.KD_StapelAnRegieÜbergeben(nStapelErstellopt, True, KDRegieÜbergabeParameter.KalkulationsArt.NachMaterialpreis)
+            nRegieProvider.KD_StapelAnRegieÜbergeben(nStapelErstellopt, True, KDRegieÜbergabeParameter.KalkulationsArt.Zuschlagspreise)
             ' Reloads the batch view so it shows the advanced due dates and the billing handover.
             StapelShowData()
         End If
@@ -206,7 +206,7 @@ Public Class KDStapelListen
         End If
 
         ' Without a KDStapelEingrVorschau subform, staff from the card index is assumed.
-        Return KDStapelProvider.KDStapelErstellenOption.PersonalAusKartei
+        Return KDStapelProvider.KDStapelErstellenOption.TabelleStapel
     End Function
     Private Sub StapelShowData()
         If Not m_KDStapelOption Is Nothing AndAlso Not m_KDStapelOption.FormStapelParent Is Nothing AndAlso m_KDStapelOption.FormStapelParent.SubFormHolder1.SubForm IsNot Nothing Then
@@ -233,13 +233,13 @@ Public Class KDStapelListen
         Return nRegieDruckParam
 
     End Function
-    Private Function GetAktuelleRegieVorgangsArt() As RegieAuftrag.RegieArten
+    Private Function GetAktuelleRegieVorgangsArt() As RegieDaten.RegieAuftrag.RegieArten
         If Not m_KDStapelOption Is Nothing AndAlso Not m_KDStapelOption.KDStapelFilter Is Nothing AndAlso Not UtilString.IsStringLeer(m_KDStapelOption.KDStapelFilter.RegieVorgangsNr) Then
             Return KDRegieProvider.GetVorgangArt(m_KDStapelOption.KDStapelFilter.RegieVorgangsNr)
         End If
         ' With no Regie operation number in the filter, the operation counts as a service
         ' contract.
-        Return RegieAuftrag.RegieArten.SK_RegieVertrag
+        Return RegieDaten.RegieAuftrag.RegieArten.Wartungsauftrag
     End Function
 
     Private Sub cmbListen_SelectionChangeCommitted(sender As Object, e As System.EventArgs) Handles cmbListen.SelectionChangeCommitted

@@ -8,17 +8,17 @@ Imports Quatero.Basis.Datentypen
 ''' </summary>
 Public Class KDStapelOption
 
-    Private Const DEFAULT_FILTER_TYP = KDStapelProvider.KDStapelFilterTyp.KD
-    Private Const DEFAULT_FILTER_FÄLLIGTYP = KDStapelProvider.KDStapelFilterFälligTyp.WZ
-    Private Const DEFAULT_VERWENDUNG = KDStapelProvider.KDStapelVerwendung.Standard
+    Private Const DEFAULT_FILTER_TYP = KDStapelProvider.KDStapelFilterTyp.WartungsAufträgeNachFälligkeit
+    Private Const DEFAULT_FILTER_FÄLLIGTYP = KDStapelProvider.KDStapelFilterFälligTyp.NurWartung
+    Private Const DEFAULT_VERWENDUNG = KDStapelProvider.KDStapelVerwendung.Eingrenzung
 
-    Public Property KDStapelVerwendungAuswahl As KDStapelProvider.KDStapelVerwendung = KDStapelProvider.KDStapelVerwendung.Standard
+    Public Property KDStapelVerwendungAuswahl As KDStapelProvider.KDStapelVerwendung = KDStapelProvider.KDStapelVerwendung.Eingrenzung
     ''' <summary>
     ''' Every constructor overwrites this initial value. The shorter overloads pass
     ''' DEFAULT_FILTER_TYP.
     ''' </summary>
-    Public Property KDStapelFilterTypAuswahl As KDStapelProvider.KDStapelFilterTyp = KDStapelProvider.KDStapelFilterTyp.KD
-    Public Property KDStapelFilterFälligTypAuswahl As KDStapelProvider.KDStapelFilterFälligTyp = KDStapelProvider.KDStapelFilterFälligTyp.WZ
+    Public Property KDStapelFilterTypAuswahl As KDStapelProvider.KDStapelFilterTyp = KDStapelProvider.KDStapelFilterTyp.WartungsAufträgeNachFälligkeit
+    Public Property KDStapelFilterFälligTypAuswahl As KDStapelProvider.KDStapelFilterFälligTyp = KDStapelProvider.KDStapelFilterFälligTyp.NurWartung
     ''' <summary>
     ''' Each instance gets its own filter object, so changing it never affects another option set.
     ''' </summary>

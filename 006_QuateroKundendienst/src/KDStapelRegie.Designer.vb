@@ -48,7 +48,7 @@ Partial Class KDStapelRegie
         Me.btnRegieÜbergabe.Location = New System.Drawing.Point(337, 19)
         Me.btnRegieÜbergabe.Name = "btnRegieÜbergabe"
         Me.btnRegieÜbergabe.Size = New System.Drawing.Size(179, 32)
-        Me.btnRegieÜbergabe.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnRegieÜbergabe.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnRegieÜbergabe.EvrovanClickOnEnter = False
         Me.btnRegieÜbergabe.EvrovanImageKey = "Regie"
         Me.btnRegieÜbergabe.TabIndex = 7

@@ -44,7 +44,7 @@ Public Class KDStapelRegie
 
         ' Änderung 16.12.2009 - Die Übergabe erfolgt jetzt über eine eigene Logik, ähnlich Kostenüberwachung
         Dim vKDRegieProvider As New KDRegieProvider
-        vKDRegieProvider.KD_StapelAnRegieÜbergeben(vErstellOption, True, KDRegieÜbergabeParameter.KalkulationsArt.Brutto)
+        vKDRegieProvider.KD_StapelAnRegieÜbergeben(vErstellOption, True, KDRegieÜbergabeParameter.KalkulationsArt.Listenpreise)
 
         ' Reloads the preview so it shows the batch after the handover.
         StapelShowData()

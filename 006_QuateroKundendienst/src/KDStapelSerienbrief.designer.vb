@@ -49,7 +49,7 @@ Partial Class KDStapelSerienbrief
         Me.btnVorgabewerte_Vorlagen.Location = New System.Drawing.Point(250, 25)
         Me.btnVorgabewerte_Vorlagen.Name = "btnVorgabewerte_Vorlagen"
         Me.btnVorgabewerte_Vorlagen.Size = New System.Drawing.Size(26, 24)
-        Me.btnVorgabewerte_Vorlagen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.W16_H16
+        Me.btnVorgabewerte_Vorlagen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnVorgabewerte_Vorlagen.EvrovanClickOnEnter = False
         Me.btnVorgabewerte_Vorlagen.EvrovanImageKey = ""
         Me.btnVorgabewerte_Vorlagen.TabIndex = 14
@@ -64,7 +64,7 @@ Partial Class KDStapelSerienbrief
         Me.btnDrucken.Location = New System.Drawing.Point(412, 19)
         Me.btnDrucken.Name = "btnDrucken"
         Me.btnDrucken.Size = New System.Drawing.Size(105, 32)
-        Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.W24_H24
+        Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnDrucken.EvrovanClickOnEnter = False
         Me.btnDrucken.EvrovanImageKey = "Word"
         Me.btnDrucken.TabIndex = 13

@@ -103,7 +103,7 @@ Public Class KDStapelSerienbrief
     End Sub
 
     Private Sub btnVorgabewerte_Vorlagen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVorgabewerte_Vorlagen.Click
-        VorgabeApp.OpenVorgabewerte("Adressen", "Serienbriefe", True, Nothing, VorgabeBaumConfigFile.Standard)
+        VorgabeApp.OpenVorgabewerte("Adressen", "Serienbriefe", True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
         ' Reloads the table after the templates may have been edited. This also reapplies the
         ' selection saved at the last close, replacing the current one.
         LoadcmbSerienbriefVorlage()
@@ -140,7 +140,7 @@ Public Class KDStapelSerienbrief
         Dim AktuelleKDStapelErstellOption As KDStapelProvider.KDStapelErstellenOption = GetAktuelleStapelErstellOption()
 
         Sortierung = GetSortierung()
-        KD_StapelInWordTabelleLaden(AktuelleKDStapelErstellOption, Sortierung)
+        KDConnect.KD_StapelInWordTabelleLaden(AktuelleKDStapelErstellOption, Sortierung)
         Dim adrWordProv As New AdrWordProvider
 
         'Load adresses in wordtemplate
@@ -160,11 +160,11 @@ Public Class KDStapelSerienbrief
         If WordAufbereitungOK Then
             ' Due dates advance only after Word processed the letter, so a failed merge leaves the
             ' batch untouched.
-            KD_StapelFälligkeitenHochsetzen(AktuelleKDStapelErstellOption, True)
+            KDConnect.KD_StapelFälligkeitenHochsetzen(AktuelleKDStapelErstellOption, True)
 
             'Übertragung an regie
             Dim RegieProv As New KDRegieProvider
-            RegieProv.KD_StapelAnRegieÜbergeben(AktuelleKDStapelErstellOption, True, KDRegieÜbergabeParameter.KalkulationsArt.Automatisch)
+            RegieProv.KD_StapelAnRegieÜbergeben(AktuelleKDStapelErstellOption, True, KDRegieÜbergabeParameter.KalkulationsArt.Undefiniert)
 
             'Anzeige aktualisieren 
             StapelShowData()

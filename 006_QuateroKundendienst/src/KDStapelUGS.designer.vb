@@ -43,7 +43,7 @@ Partial Class KDStapelUGS
         Me.btnUGSErzeugen.Location = New System.Drawing.Point(415, 19)
         Me.btnUGSErzeugen.Name = "btnUGSErzeugen"
         Me.btnUGSErzeugen.Size = New System.Drawing.Size(101, 32)
-        Me.btnUGSErzeugen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Norm
+        Me.btnUGSErzeugen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnUGSErzeugen.EvrovanClickOnEnter = False
         Me.btnUGSErzeugen.EvrovanImageKey = ""
         Me.btnUGSErzeugen.TabIndex = 7

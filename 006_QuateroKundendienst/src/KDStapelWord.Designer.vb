@@ -56,7 +56,7 @@ Partial Class KDStapelWord
         Me.btnVorschau.Location = New System.Drawing.Point(350, 19)
         Me.btnVorschau.Name = "btnVorschau"
         Me.btnVorschau.Size = New System.Drawing.Size(105, 32)
-        Me.btnVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Große32
+        Me.btnVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnVorschau.EvrovanClickOnEnter = False
         Me.btnVorschau.EvrovanImageKey = "Vorschau"
         Me.btnVorschau.TabIndex = 16
@@ -79,7 +79,7 @@ Partial Class KDStapelWord
         Me.btnVorgabewerte_Vorlagen.Location = New System.Drawing.Point(250, 25)
         Me.btnVorgabewerte_Vorlagen.Name = "btnVorgabewerte_Vorlagen"
         Me.btnVorgabewerte_Vorlagen.Size = New System.Drawing.Size(26, 24)
-        Me.btnVorgabewerte_Vorlagen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein16
+        Me.btnVorgabewerte_Vorlagen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnVorgabewerte_Vorlagen.EvrovanClickOnEnter = False
         Me.btnVorgabewerte_Vorlagen.EvrovanImageKey = ""
         Me.btnVorgabewerte_Vorlagen.TabIndex = 14
@@ -94,7 +94,7 @@ Partial Class KDStapelWord
         Me.btnDrucken.Location = New System.Drawing.Point(461, 19)
         Me.btnDrucken.Name = "btnDrucken"
         Me.btnDrucken.Size = New System.Drawing.Size(105, 32)
-        Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Große32
+        Me.btnDrucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnDrucken.EvrovanClickOnEnter = False
         Me.btnDrucken.EvrovanImageKey = "Word"
         Me.btnDrucken.TabIndex = 13

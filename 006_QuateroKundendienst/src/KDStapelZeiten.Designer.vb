@@ -52,7 +52,7 @@ Partial Class KDStapelZeiten
         Me.btnZeitenBuchen.Location = New System.Drawing.Point(345, 19)
         Me.btnZeitenBuchen.Name = "btnZeitenBuchen"
         Me.btnZeitenBuchen.Size = New System.Drawing.Size(173, 32)
-        Me.btnZeitenBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnZeitenBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnZeitenBuchen.EvrovanClickOnEnter = False
         Me.btnZeitenBuchen.EvrovanImageKey = "Kostenüberw"
         Me.btnZeitenBuchen.TabIndex = 7

@@ -140,7 +140,7 @@ Public Class KDStapelZeiten
         End If
 
         If EvrovanMsgBox.Show("Die Wartungspauschalen an die Kostenüberwachung übergeben?",
-                           EvrovanMsgBoxStyle.YesOrNo, "Übergeben", "Abbrechen", "Kundendienst Einsätze/Zeiten") <> EvrovanMsgBoxResult.Yes Then Exit Sub
+                           EvrovanMsgBoxStyle.ButtonYesNo, "Übergeben", "Abbrechen", "Kundendienst Einsätze/Zeiten") <> EvrovanMsgBoxResult.EvrovanYes Then Exit Sub
 
         Me.Cursor = Cursors.WaitCursor
 

@@ -187,7 +187,7 @@ Partial Class KDSuchenGross
         Me.grdSuche.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn15)
         Me.grdSuche.EvrovanDGVEditColumns = Nothing
         Me.grdSuche.EvrovanDGVRegistryKey = "KD_SucheGrid"
-        Me.grdSuche.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.KeinSpeichern
+        Me.grdSuche.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdSuche.TabIndex = 7
         '
         'btnSuche
@@ -196,7 +196,7 @@ Partial Class KDSuchenGross
         Me.btnSuche.Location = New System.Drawing.Point(377, 4)
         Me.btnSuche.Name = "btnSuche"
         Me.btnSuche.Size = New System.Drawing.Size(26, 24)
-        Me.btnSuche.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnSuche.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSuche.EvrovanClickOnEnter = False
         Me.btnSuche.EvrovanImageKey = "Suchen"
         Me.btnSuche.TabIndex = 24

@@ -113,7 +113,7 @@ Public Class KDSuchenGross
 
         Cursor = Cursors.WaitCursor
 
-        Me.bsErgebnis.DataSource = Allgemein.KDConnect.KD_SucheDetail(Me.txtSuchwort.Text, CType(UtilInt.NZ(Me.cmbInTyp.SelectedValue, -1), Allgemein.KDConnect.KDSucheDetailBaumTyp), UtilInt.NZ(Me.cmbAnlage.SelectedValue, -1))
+        Me.bsErgebnis.DataSource = KDConnect.KD_SucheDetail(Me.txtSuchwort.Text, CType(UtilInt.NZ(Me.cmbInTyp.SelectedValue, -1), KDConnect.KDSucheDetailBaumTyp), UtilInt.NZ(Me.cmbAnlage.SelectedValue, -1))
         Me.bNavErgebnis.BindingSource = Me.bsErgebnis
 
         grdSuche.EvrovanDGVColsNotInvisible = New String() {"SortID", "AnlageID", "AnlageBaumID", "TypBaumID"}
@@ -135,7 +135,7 @@ Public Class KDSuchenGross
             ' Reuse the customer window while it is still visible; after it is closed or hidden,
             ' open a new one.
             If _CurrentAnzeigeKDForm Is Nothing OrElse _CurrentAnzeigeKDForm.Visible = False Then
-                _CurrentAnzeigeKDForm = Allgemein.KDConnect.KundendienstNeuÖffnen(_KdNr)
+                _CurrentAnzeigeKDForm = KDConnect.KundendienstNeuÖffnen(_KdNr)
             Else
                 _CurrentAnzeigeKDForm.ShowAdresse(New Adresse(_KdNr, AdrGruppe.Kunde))
             End If
@@ -152,7 +152,7 @@ Public Class KDSuchenGross
 
             If _CurrentAnzeigeKDForm Is Nothing OrElse _CurrentAnzeigeKDForm.Visible = False Then
                 '1. Formular starten
-                _CurrentAnzeigeKDForm = Allgemein.KDConnect.KundendienstNeuÖffnen(0)
+                _CurrentAnzeigeKDForm = KDConnect.KundendienstNeuÖffnen(0)
                 'Kunde und Element im Baum suchen
                 _CurrentAnzeigeKDForm.ShowBaumElement(New Adresse(_KdNr, AdrGruppe.Kunde), _TypBaumID)
             Else
@@ -166,7 +166,7 @@ Public Class KDSuchenGross
         Dim ExcelCon As New Quatero.Basis.ExcelCon
 
         If ExcelCon.CheckExcel Then
-            ExcelCon.InvisibleColsColl = grdSuche.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.AllVisibleDisplayTexte)
+            ExcelCon.InvisibleColsColl = grdSuche.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.HeaderText)
             ExcelCon.NewWorkbook(Nothing)
             ' Rows come from the DataTable, not the grid, so the export ignores the grid's sort
             ' order.

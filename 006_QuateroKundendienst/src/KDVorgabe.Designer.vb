@@ -78,7 +78,7 @@ Partial Class KDVorgabe
         Me.grpGlobal.VorgabeKey = ""
         Me.grpGlobal.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Global
         Me.grpGlobal.VorgabeSelectedValue = -1
-        Me.grpGlobal.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Systemvorgabe
+        Me.grpGlobal.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'lblVorFälligkeitMelden
         '
@@ -96,13 +96,13 @@ Partial Class KDVorgabe
         Me.cmbFälligVorherMeldenTage.Name = "cmbFälligVorherMeldenTage"
         Me.cmbFälligVorherMeldenTage.Size = New System.Drawing.Size(127, 21)
         Me.cmbFälligVorherMeldenTage.TabIndex = 67
-        Me.cmbFälligVorherMeldenTage.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Werteliste
+        Me.cmbFälligVorherMeldenTage.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbFälligVorherMeldenTage.VorgabeDefaultValue = "7"
         Me.cmbFälligVorherMeldenTage.VorgabeInfoText = "In welchem Zeitraum vor der Fälligkeit die Fälligkeitsmeldung schon angezeigt wer" & _
             "den soll."
         Me.cmbFälligVorherMeldenTage.VorgabeKey = "KDAbTageVorherFällig"
         Me.cmbFälligVorherMeldenTage.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Global
-        Me.cmbFälligVorherMeldenTage.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Systemvorgabe
+        Me.cmbFälligVorherMeldenTage.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label6
         '
@@ -126,7 +126,7 @@ Partial Class KDVorgabe
             "igt."
         Me.chkFälligkeitenMelden.VorgabeKey = "KDFälligkeitenMelden"
         Me.chkFälligkeitenMelden.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.chkFälligkeitenMelden.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Systemvorgabe
+        Me.chkFälligkeitenMelden.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label3
         '
@@ -149,7 +149,7 @@ Partial Class KDVorgabe
         Me.chkDurchzuInABA.VorgabeInfoText = ""
         Me.chkDurchzuInABA.VorgabeKey = "KDBemerkungInArbeitsauftragÜbernehmen"
         Me.chkDurchzuInABA.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.chkDurchzuInABA.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Systemvorgabe
+        Me.chkDurchzuInABA.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'cmbKDBaumAnlageSortierung
         '
@@ -159,12 +159,12 @@ Partial Class KDVorgabe
         Me.cmbKDBaumAnlageSortierung.Name = "cmbKDBaumAnlageSortierung"
         Me.cmbKDBaumAnlageSortierung.Size = New System.Drawing.Size(149, 21)
         Me.cmbKDBaumAnlageSortierung.TabIndex = 35
-        Me.cmbKDBaumAnlageSortierung.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Werteliste
+        Me.cmbKDBaumAnlageSortierung.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbKDBaumAnlageSortierung.VorgabeDefaultValue = "0"
         Me.cmbKDBaumAnlageSortierung.VorgabeInfoText = "Sortierung der Anlagen im Kundenbaum."
         Me.cmbKDBaumAnlageSortierung.VorgabeKey = "KDBaumAnlageSortierung"
         Me.cmbKDBaumAnlageSortierung.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Global
-        Me.cmbKDBaumAnlageSortierung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Systemvorgabe
+        Me.cmbKDBaumAnlageSortierung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label2
         '
@@ -183,12 +183,12 @@ Partial Class KDVorgabe
         Me.cmbKDBaumAdrSortierung.Name = "cmbKDBaumAdrSortierung"
         Me.cmbKDBaumAdrSortierung.Size = New System.Drawing.Size(149, 21)
         Me.cmbKDBaumAdrSortierung.TabIndex = 33
-        Me.cmbKDBaumAdrSortierung.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Feldliste
+        Me.cmbKDBaumAdrSortierung.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbKDBaumAdrSortierung.VorgabeDefaultValue = "Nummer"
         Me.cmbKDBaumAdrSortierung.VorgabeInfoText = "Sortierung der Adressen im Kundenbaum."
         Me.cmbKDBaumAdrSortierung.VorgabeKey = "KDBaumAdrSortierung"
         Me.cmbKDBaumAdrSortierung.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Global
-        Me.cmbKDBaumAdrSortierung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Systemvorgabe
+        Me.cmbKDBaumAdrSortierung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label1
         '
@@ -219,7 +219,7 @@ Partial Class KDVorgabe
         Me.txtEinsätze.VorgabeInfoText = Nothing
         Me.txtEinsätze.VorgabeKey = "KD_EinsätzeZeitenAbDatum"
         Me.txtEinsätze.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Global
-        Me.txtEinsätze.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Systemvorgabe
+        Me.txtEinsätze.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'btnKonsistenzPrüfen
         '
@@ -258,7 +258,7 @@ Partial Class KDVorgabe
         Me.grpLokal.VorgabeKey = Nothing
         Me.grpLokal.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Global
         Me.grpLokal.VorgabeSelectedValue = -1
-        Me.grpLokal.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Systemvorgabe
+        Me.grpLokal.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label7
         '
@@ -282,7 +282,7 @@ Partial Class KDVorgabe
             "Texte vorschlägt."
         Me.VorgabeCheckBox2.VorgabeKey = "AnlageEingabeMenüAnzeigen"
         Me.VorgabeCheckBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Benutzervorgabe
+        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'btnStandardFarbe
         '
@@ -307,7 +307,7 @@ Partial Class KDVorgabe
         Me.txtHintergrundFarbe.VorgabeInfoText = Nothing
         Me.txtHintergrundFarbe.VorgabeKey = "KDHintergrundFarbe"
         Me.txtHintergrundFarbe.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.User
-        Me.txtHintergrundFarbe.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Benutzervorgabe
+        Me.txtHintergrundFarbe.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label4
         '
@@ -339,7 +339,7 @@ Partial Class KDVorgabe
         Me.txtHintergrundFarbeAuswahl.VorgabeInfoText = ""
         Me.txtHintergrundFarbeAuswahl.VorgabeKey = Nothing
         Me.txtHintergrundFarbeAuswahl.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Global
-        Me.txtHintergrundFarbeAuswahl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Systemvorgabe
+        Me.txtHintergrundFarbeAuswahl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'cmbRegieStandardauswahl
         '
@@ -349,12 +349,12 @@ Partial Class KDVorgabe
         Me.cmbRegieStandardauswahl.Name = "cmbRegieStandardauswahl"
         Me.cmbRegieStandardauswahl.Size = New System.Drawing.Size(149, 21)
         Me.cmbRegieStandardauswahl.TabIndex = 70
-        Me.cmbRegieStandardauswahl.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Werteliste
+        Me.cmbRegieStandardauswahl.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbRegieStandardauswahl.VorgabeDefaultValue = "2"
         Me.cmbRegieStandardauswahl.VorgabeInfoText = "Voreingestellte Auswahl beim 'Drucken in die Auswahl' von Regie aus. "
         Me.cmbRegieStandardauswahl.VorgabeKey = "KDStapelStandardAuswahlRegie"
         Me.cmbRegieStandardauswahl.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Global
-        Me.cmbRegieStandardauswahl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Systemvorgabe
+        Me.cmbRegieStandardauswahl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label8
         '

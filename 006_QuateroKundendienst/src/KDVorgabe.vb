@@ -69,33 +69,33 @@ Public Class KDVorgabe
 
         ' The values are days before the due date. The default "7" must stay among them.
         Me.cmbFälligVorherMeldenTage.SetWerteliste("0" & ";" _
-        & KDFälligkeitProvider.GetFälligkeitsTageText(0, KDFälligkeitProvider.FälligkeitsTageTextTyp.KurzeBezeichnung) & ";" _
+        & KDFälligkeitProvider.GetFälligkeitsTageText(0, KDFälligkeitProvider.FälligkeitsTageTextTyp.VorgabewerteText) & ";" _
         & "1" & ";" _
-        & KDFälligkeitProvider.GetFälligkeitsTageText(1, KDFälligkeitProvider.FälligkeitsTageTextTyp.KurzeBezeichnung) & ";" _
+        & KDFälligkeitProvider.GetFälligkeitsTageText(1, KDFälligkeitProvider.FälligkeitsTageTextTyp.VorgabewerteText) & ";" _
         & "2" & ";" _
-        & KDFälligkeitProvider.GetFälligkeitsTageText(2, KDFälligkeitProvider.FälligkeitsTageTextTyp.KurzeBezeichnung) & ";" _
+        & KDFälligkeitProvider.GetFälligkeitsTageText(2, KDFälligkeitProvider.FälligkeitsTageTextTyp.VorgabewerteText) & ";" _
         & "3" & ";" _
-        & KDFälligkeitProvider.GetFälligkeitsTageText(3, KDFälligkeitProvider.FälligkeitsTageTextTyp.KurzeBezeichnung) & ";" _
+        & KDFälligkeitProvider.GetFälligkeitsTageText(3, KDFälligkeitProvider.FälligkeitsTageTextTyp.VorgabewerteText) & ";" _
         & "4" & ";" _
-        & KDFälligkeitProvider.GetFälligkeitsTageText(4, KDFälligkeitProvider.FälligkeitsTageTextTyp.KurzeBezeichnung) & ";" _
+        & KDFälligkeitProvider.GetFälligkeitsTageText(4, KDFälligkeitProvider.FälligkeitsTageTextTyp.VorgabewerteText) & ";" _
         & "5" & ";" _
-        & KDFälligkeitProvider.GetFälligkeitsTageText(5, KDFälligkeitProvider.FälligkeitsTageTextTyp.KurzeBezeichnung) & ";" _
+        & KDFälligkeitProvider.GetFälligkeitsTageText(5, KDFälligkeitProvider.FälligkeitsTageTextTyp.VorgabewerteText) & ";" _
         & "6" & ";" _
-        & KDFälligkeitProvider.GetFälligkeitsTageText(6, KDFälligkeitProvider.FälligkeitsTageTextTyp.KurzeBezeichnung) & ";" _
+        & KDFälligkeitProvider.GetFälligkeitsTageText(6, KDFälligkeitProvider.FälligkeitsTageTextTyp.VorgabewerteText) & ";" _
         & "7" & ";" _
-        & KDFälligkeitProvider.GetFälligkeitsTageText(7, KDFälligkeitProvider.FälligkeitsTageTextTyp.KurzeBezeichnung) & ";" _
+        & KDFälligkeitProvider.GetFälligkeitsTageText(7, KDFälligkeitProvider.FälligkeitsTageTextTyp.VorgabewerteText) & ";" _
         & "10" & ";" _
-        & KDFälligkeitProvider.GetFälligkeitsTageText(10, KDFälligkeitProvider.FälligkeitsTageTextTyp.KurzeBezeichnung) & ";" _
+        & KDFälligkeitProvider.GetFälligkeitsTageText(10, KDFälligkeitProvider.FälligkeitsTageTextTyp.VorgabewerteText) & ";" _
         & "14" & ";" _
-        & KDFälligkeitProvider.GetFälligkeitsTageText(14, KDFälligkeitProvider.FälligkeitsTageTextTyp.KurzeBezeichnung) & ";" _
+        & KDFälligkeitProvider.GetFälligkeitsTageText(14, KDFälligkeitProvider.FälligkeitsTageTextTyp.VorgabewerteText) & ";" _
         & "21" & ";" _
-        & KDFälligkeitProvider.GetFälligkeitsTageText(21, KDFälligkeitProvider.FälligkeitsTageTextTyp.KurzeBezeichnung) & ";" _
+        & KDFälligkeitProvider.GetFälligkeitsTageText(21, KDFälligkeitProvider.FälligkeitsTageTextTyp.VorgabewerteText) & ";" _
         & "30" & ";" _
-        & KDFälligkeitProvider.GetFälligkeitsTageText(30, KDFälligkeitProvider.FälligkeitsTageTextTyp.KurzeBezeichnung) & ";" _
+        & KDFälligkeitProvider.GetFälligkeitsTageText(30, KDFälligkeitProvider.FälligkeitsTageTextTyp.VorgabewerteText) & ";" _
         & "60" & ";" _
-        & KDFälligkeitProvider.GetFälligkeitsTageText(60, KDFälligkeitProvider.FälligkeitsTageTextTyp.KurzeBezeichnung) & ";" _
+        & KDFälligkeitProvider.GetFälligkeitsTageText(60, KDFälligkeitProvider.FälligkeitsTageTextTyp.VorgabewerteText) & ";" _
         & "90" & ";" _
-        & KDFälligkeitProvider.GetFälligkeitsTageText(90, KDFälligkeitProvider.FälligkeitsTageTextTyp.KurzeBezeichnung) & ";")
+        & KDFälligkeitProvider.GetFälligkeitsTageText(90, KDFälligkeitProvider.FälligkeitsTageTextTyp.VorgabewerteText) & ";")
 
         ' Sets visibility once for the current checkbox state. Later changes go through
         ' CheckedChanged.

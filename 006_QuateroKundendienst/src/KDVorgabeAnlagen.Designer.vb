@@ -93,7 +93,7 @@ Partial Class KDVorgabeAnlagen
         Me.grpGlobal.VorgabeKey = ""
         Me.grpGlobal.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
         Me.grpGlobal.VorgabeSelectedValue = -1
-        Me.grpGlobal.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Einstellungen
+        Me.grpGlobal.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'bNavSpalten
         '
@@ -194,7 +194,7 @@ Partial Class KDVorgabeAnlagen
         Me.grdSpalten.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn3)
         Me.grdSpalten.EvrovanDGVEditColumns = Nothing
         Me.grdSpalten.EvrovanDGVRegistryKey = "EvrovanForm_KDAnlagenSpalten"
-        Me.grdSpalten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Keine
+        Me.grdSpalten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdSpalten.EvrovanDGVStyle = True
         Me.grdSpalten.TabIndex = 12
         '
@@ -224,7 +224,7 @@ Partial Class KDVorgabeAnlagen
         Me.grpAnlage.VorgabeKey = Nothing
         Me.grpAnlage.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
         Me.grpAnlage.VorgabeSelectedValue = -1
-        Me.grpAnlage.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Einstellungen
+        Me.grpAnlage.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'txtNummer
         '
@@ -235,7 +235,7 @@ Partial Class KDVorgabeAnlagen
         Me.txtNummer.EvrovanDataBoundProzentBox = False
         Me.txtNummer.EvrovanFormatEnabled = False
         Me.txtNummer.EvrovanFormatString = "#,##0.00"
-        Me.txtNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtNummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtNummer.EvrovanOnFocusTextSelected = False
         Me.txtNummer.EvrovanProzentAusgabeAktivieren = False
@@ -259,7 +259,7 @@ Partial Class KDVorgabeAnlagen
         Me.btnOpenIconFolder.Location = New System.Drawing.Point(575, 52)
         Me.btnOpenIconFolder.Name = "btnOpenIconFolder"
         Me.btnOpenIconFolder.Size = New System.Drawing.Size(26, 24)
-        Me.btnOpenIconFolder.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnOpenIconFolder.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnOpenIconFolder.EvrovanClickOnEnter = False
         Me.btnOpenIconFolder.EvrovanImageKey = "Ordner"
         Me.btnOpenIconFolder.TabIndex = 31
@@ -304,7 +304,7 @@ Partial Class KDVorgabeAnlagen
         Me.txtAnlagenbezeichnung.EvrovanDataBoundProzentBox = False
         Me.txtAnlagenbezeichnung.EvrovanFormatEnabled = False
         Me.txtAnlagenbezeichnung.EvrovanFormatString = "#,##0.00"
-        Me.txtAnlagenbezeichnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Double
+        Me.txtAnlagenbezeichnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtAnlagenbezeichnung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAnlagenbezeichnung.EvrovanOnFocusTextSelected = False
         Me.txtAnlagenbezeichnung.EvrovanProzentAusgabeAktivieren = False
@@ -338,7 +338,7 @@ Partial Class KDVorgabeAnlagen
         Me.VorgabeRadGroup1.VorgabeKey = ""
         Me.VorgabeRadGroup1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
         Me.VorgabeRadGroup1.VorgabeSelectedValue = -1
-        Me.VorgabeRadGroup1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Einstellungen
+        Me.VorgabeRadGroup1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'bNavZeilen
         '
@@ -427,7 +427,7 @@ Partial Class KDVorgabeAnlagen
         Me.grdZeilen.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn6)
         Me.grdZeilen.EvrovanDGVEditColumns = Nothing
         Me.grdZeilen.EvrovanDGVRegistryKey = "EvrovanForm_KDAnlagenZeilen"
-        Me.grdZeilen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Keine
+        Me.grdZeilen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdZeilen.EvrovanDGVStyle = True
         Me.grdZeilen.TabIndex = 10
         '
@@ -455,7 +455,7 @@ Partial Class KDVorgabeAnlagen
         Me.btnPlus.Location = New System.Drawing.Point(259, 10)
         Me.btnPlus.Name = "btnPlus"
         Me.btnPlus.Size = New System.Drawing.Size(26, 24)
-        Me.btnPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnPlus.EvrovanClickOnEnter = False
         Me.btnPlus.EvrovanImageKey = "Plus"
         Me.btnPlus.TabIndex = 32
@@ -468,7 +468,7 @@ Partial Class KDVorgabeAnlagen
         Me.btnMinus.Location = New System.Drawing.Point(285, 10)
         Me.btnMinus.Name = "btnMinus"
         Me.btnMinus.Size = New System.Drawing.Size(26, 24)
-        Me.btnMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnMinus.EvrovanClickOnEnter = False
         Me.btnMinus.EvrovanImageKey = "Minus"
         Me.btnMinus.TabIndex = 33
@@ -482,7 +482,7 @@ Partial Class KDVorgabeAnlagen
         Me.btnAnlageVorschau.Location = New System.Drawing.Point(311, 10)
         Me.btnAnlageVorschau.Name = "btnAnlageVorschau"
         Me.btnAnlageVorschau.Size = New System.Drawing.Size(108, 24)
-        Me.btnAnlageVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.MiddleL
+        Me.btnAnlageVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAnlageVorschau.EvrovanClickOnEnter = False
         Me.btnAnlageVorschau.EvrovanImageKey = "TabellenGrid"
         Me.btnAnlageVorschau.TabIndex = 36

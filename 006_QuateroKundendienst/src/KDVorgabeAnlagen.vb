@@ -369,7 +369,7 @@ Public Class KDVorgabeAnlagen
     End Sub
 
     Private Sub btnZeileLöschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZeileLöschen.Click
-        If EvrovanMsgBox.Show("Zeile wirklich löschen?", EvrovanMsgBoxStyle.JaNein, "Löschen", "Nicht löschen", "KDVorgabeAnlage", "ZeileLöschen", "Achtung") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Zeile wirklich löschen?", EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Nicht löschen", "KDVorgabeAnlage", "ZeileLöschen", "Achtung") = EvrovanMsgBoxResult.EvrovanYes Then
             bsZeilen.RemoveCurrent()
         End If
     End Sub
@@ -416,7 +416,7 @@ Public Class KDVorgabeAnlagen
 
 
         If EvrovanMsgBox.Show("Das löschen der Spalte könnte zu Datenverlust führen! " & vbNewLine & "Spalte wirklich löschen?", _
-                           EvrovanMsgBoxStyle.JaNein, "Löschen", "Nicht löschen", "KDVorgabeAnlage", "SpalteLöschen", "Achtung") = EvrovanMsgBoxResult.Yes Then
+                           EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Nicht löschen", "KDVorgabeAnlage", "SpalteLöschen", "Achtung") = EvrovanMsgBoxResult.EvrovanYes Then
 
             ' A delete entry carries only MakroID and SpaltenNr. Both are read before
             ' RemoveCurrent, because afterwards another row is current.
@@ -430,7 +430,7 @@ Public Class KDVorgabeAnlagen
 
             bsSpalten.RemoveCurrent()
 
-            ProgLog.Anlegen(ProgLog.EvrovanModul.KDAnlagenverwaltung, "Anlage Spalte gelöscht. MakroID: " & ANurLöschenMakroSpalte.MakroID & " SpaltenNr: " & ANurLöschenMakroSpalte.SpaltenNr, ProgLog.Wichtigkeit.Warnung)
+            ProgLog.Anlegen(ProgLog.EvrovanModul.Kundendienst, "Anlage Spalte gelöscht. MakroID: " & ANurLöschenMakroSpalte.MakroID & " SpaltenNr: " & ANurLöschenMakroSpalte.SpaltenNr, ProgLog.Wichtigkeit.kritisch)
 
             ANurLöschenMakroSpalte.OperationOrderID = KDMakrosSpaltenColl.GetNextOperationOrderID()
 
@@ -560,9 +560,9 @@ Public Class KDVorgabeAnlagen
         Else
 
             If EvrovanMsgBox.Show("Das löschen der Anlage könnte zu Datenverlust führen! " & vbNewLine & "Anlage wirklich löschen?", _
-                               EvrovanMsgBoxStyle.JaNein, "Löschen", "Nicht löschen", "KDVorgabeAnlage", "AnlageLöschen", "Achtung") = EvrovanMsgBoxResult.Yes Then
+                               EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Nicht löschen", "KDVorgabeAnlage", "AnlageLöschen", "Achtung") = EvrovanMsgBoxResult.EvrovanYes Then
 
-                ProgLog.Anlegen(ProgLog.EvrovanModul.KDAnlagenverwaltung, "Anlage gelöscht. Bescheichnung: " & UtilString.NZ(txtAnlagenbezeichnung.Text), ProgLog.Wichtigkeit.Warnung)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.Kundendienst, "Anlage gelöscht. Bescheichnung: " & UtilString.NZ(txtAnlagenbezeichnung.Text), ProgLog.Wichtigkeit.kritisch)
 
                 Dim KDMakroKopf As New KDMakroKopf(MakroID)
 

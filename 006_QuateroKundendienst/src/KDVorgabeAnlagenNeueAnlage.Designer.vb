@@ -56,7 +56,7 @@ Partial Class KDVorgabeAnlagenNeueAnlage
         Me.txtNummer.EvrovanDataBoundProzentBox = False
         Me.txtNummer.EvrovanFormatEnabled = False
         Me.txtNummer.EvrovanFormatString = "#,##0.00"
-        Me.txtNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Undefined
+        Me.txtNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtNummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtNummer.EvrovanProzentAusgabeAktivieren = False
         Me.txtNummer.EvrovanProzentText = "0,00000"
@@ -79,7 +79,7 @@ Partial Class KDVorgabeAnlagenNeueAnlage
         Me.txtBezeichnung.EvrovanDataBoundProzentBox = False
         Me.txtBezeichnung.EvrovanFormatEnabled = False
         Me.txtBezeichnung.EvrovanFormatString = "#,##0.00"
-        Me.txtBezeichnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Undefined
+        Me.txtBezeichnung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBezeichnung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBezeichnung.EvrovanProzentAusgabeAktivieren = False
         Me.txtBezeichnung.EvrovanProzentText = "0,00000"
@@ -100,7 +100,7 @@ Partial Class KDVorgabeAnlagenNeueAnlage
         Me.btnAnlegen.Location = New System.Drawing.Point(114, 116)
         Me.btnAnlegen.Name = "btnAnlegen"
         Me.btnAnlegen.Size = New System.Drawing.Size(100, 23)
-        Me.btnAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Medium
+        Me.btnAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAnlegen.EvrovanClickOnEnter = True
         Me.btnAnlegen.EvrovanImageKey = Nothing
         Me.btnAnlegen.TabIndex = 3
@@ -113,7 +113,7 @@ Partial Class KDVorgabeAnlagenNeueAnlage
         Me.btnAbbrechen.Location = New System.Drawing.Point(220, 116)
         Me.btnAbbrechen.Name = "btnAbbrechen"
         Me.btnAbbrechen.Size = New System.Drawing.Size(100, 23)
-        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Medium
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAbbrechen.EvrovanClickOnEnter = True
         Me.btnAbbrechen.EvrovanImageKey = Nothing
         Me.btnAbbrechen.TabIndex = 4

@@ -61,7 +61,7 @@ Partial Class KDVorgabeAnlagenNeueSpalte
         Me.txtLänge.EvrovanDataBoundProzentBox = False
         Me.txtLänge.EvrovanFormatEnabled = False
         Me.txtLänge.EvrovanFormatString = "#,##0.00"
-        Me.txtLänge.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtLänge.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtLänge.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtLänge.EvrovanOnFocusTextSelected = False
         Me.txtLänge.EvrovanProzentAusgabeAktivieren = False
@@ -104,7 +104,7 @@ Partial Class KDVorgabeAnlagenNeueSpalte
         Me.txtÜberschrift.EvrovanDataBoundProzentBox = False
         Me.txtÜberschrift.EvrovanFormatEnabled = False
         Me.txtÜberschrift.EvrovanFormatString = "#,##0.00"
-        Me.txtÜberschrift.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtÜberschrift.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtÜberschrift.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtÜberschrift.EvrovanOnFocusTextSelected = False
         Me.txtÜberschrift.EvrovanProzentAusgabeAktivieren = False

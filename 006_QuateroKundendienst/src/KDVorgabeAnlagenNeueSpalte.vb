@@ -78,18 +78,18 @@ Public Class KDVorgabeAnlagenNeueSpalte
         ' Entries are value;text pairs: the enum's integer and its name. SelectedValue is later
         ' read back as that integer.
         cmbTyp.SetWerteliste( _
-                             CInt(KDMakroSpalteTyp.KDMakroSpalteTypOption.ZeichenFeld) & ";" & _
-                             KDMakroSpalteTyp.KDMakroSpalteTypOption.ZeichenFeld.ToString & ";" & _
-                             CInt(KDMakroSpalteTyp.KDMakroSpalteTypOption.Zahl0) & ";" & _
-                             KDMakroSpalteTyp.KDMakroSpalteTypOption.Zahl0.ToString & ";" & _
-                             CInt(KDMakroSpalteTyp.KDMakroSpalteTypOption.Zahl1) & ";" & _
-                             KDMakroSpalteTyp.KDMakroSpalteTypOption.Zahl1.ToString & ";" & _
-                             CInt(KDMakroSpalteTyp.KDMakroSpalteTypOption.Zahl2) & ";" & _
-                             KDMakroSpalteTyp.KDMakroSpalteTypOption.Zahl2.ToString & ";" & _
-                             CInt(KDMakroSpalteTyp.KDMakroSpalteTypOption.Zahl3) & ";" & _
-                             KDMakroSpalteTyp.KDMakroSpalteTypOption.Zahl3.ToString & ";" & _
-                             CInt(KDMakroSpalteTyp.KDMakroSpalteTypOption.Notiz60) & ";" & _
-                             KDMakroSpalteTyp.KDMakroSpalteTypOption.Notiz60.ToString)
+                             CInt(KDMakroSpalteTyp.KDMakroSpalteTypOption.Text) & ";" & _
+                             KDMakroSpalteTyp.KDMakroSpalteTypOption.Text.ToString & ";" & _
+                             CInt(KDMakroSpalteTyp.KDMakroSpalteTypOption.Zahl) & ";" & _
+                             KDMakroSpalteTyp.KDMakroSpalteTypOption.Zahl.ToString & ";" & _
+                             CInt(KDMakroSpalteTyp.KDMakroSpalteTypOption.Zahl) & ";" & _
+                             KDMakroSpalteTyp.KDMakroSpalteTypOption.Zahl.ToString & ";" & _
+                             CInt(KDMakroSpalteTyp.KDMakroSpalteTypOption.Zahl) & ";" & _
+                             KDMakroSpalteTyp.KDMakroSpalteTypOption.Zahl.ToString & ";" & _
+                             CInt(KDMakroSpalteTyp.KDMakroSpalteTypOption.Zahl) & ";" & _
+                             KDMakroSpalteTyp.KDMakroSpalteTypOption.Zahl.ToString & ";" & _
+                             CInt(KDMakroSpalteTyp.KDMakroSpalteTypOption.Text) & ";" & _
+                             KDMakroSpalteTyp.KDMakroSpalteTypOption.Text.ToString)
     End Sub
 
     Private Sub LoadMakroSpalte()
@@ -163,7 +163,7 @@ Public Class KDVorgabeAnlagenNeueSpalte
         ' Only ZeichenFeld has an editable length. In Anlegen mode this runs only after a
         ' committed selection, so until then the length stays editable.
         Select Case UtilInt.NZ(Me.cmbTyp.SelectedValue)
-            Case KDMakroSpalteTyp.KDMakroSpalteTypOption.ZeichenFeld
+            Case KDMakroSpalteTyp.KDMakroSpalteTypOption.Text
                 Me.txtLänge.ReadOnly = False
             Case Else
                 Me.txtLänge.ReadOnly = True

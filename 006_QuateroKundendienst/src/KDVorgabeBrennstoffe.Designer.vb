@@ -126,7 +126,7 @@ Partial Class KDVorgabeBrennstoffe
         Me.grdBrennstoffe.EvrovanDGVColsNotInvisible = Nothing
         Me.grdBrennstoffe.EvrovanDGVEditColumns = Nothing
         Me.grdBrennstoffe.EvrovanDGVRegistryKey = "KDVorgabeBrennstoffe_grdBrennstoffe"
-        Me.grdBrennstoffe.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdBrennstoffe.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdBrennstoffe.EvrovanDGVStyle = True
         Me.grdBrennstoffe.TabIndex = 3
         '

@@ -133,7 +133,7 @@ Partial Class KDVorgabeFavoriten
         Me.grdFavoriten.EvrovanDGVColsNotInvisible = New String() {"ID", "AnlageID"}
         Me.grdFavoriten.EvrovanDGVEditColumns = Nothing
         Me.grdFavoriten.EvrovanDGVRegistryKey = ""
-        Me.grdFavoriten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.UserConfiguration
+        Me.grdFavoriten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdFavoriten.EvrovanDGVStyle = True
         Me.grdFavoriten.TabIndex = 12
         '

@@ -126,7 +126,7 @@ Partial Class KDVorgabeIntervalle
         Me.grdIntervalle.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn4)
         Me.grdIntervalle.EvrovanDGVEditColumns = Nothing
         Me.grdIntervalle.EvrovanDGVRegistryKey = "KDVorgabeIntervalle_grdIntervalle"
-        Me.grdIntervalle.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdIntervalle.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdIntervalle.EvrovanDGVStyle = True
         Me.grdIntervalle.TabIndex = 12
         '

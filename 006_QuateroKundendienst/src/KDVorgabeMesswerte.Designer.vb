@@ -99,7 +99,7 @@ Partial Class KDVorgabeMesswerte
         Me.VorgabeRadGroup1.VorgabeKey = ""
         Me.VorgabeRadGroup1.VorgabeRegistrySection = Basis.Registry.RegistrySection.EvrovanMENO
         Me.VorgabeRadGroup1.VorgabeSelectedValue = -1
-        Me.VorgabeRadGroup1.VorgabeTyp = Basis.Vorgaben.VorgabeType.Zahl
+        Me.VorgabeRadGroup1.VorgabeTyp = Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'cmbAnlage
         '
@@ -156,7 +156,7 @@ Partial Class KDVorgabeMesswerte
         Me.grdSpaltenSicht.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn4)
         Me.grdSpaltenSicht.EvrovanDGVEditColumns = Nothing
         Me.grdSpaltenSicht.EvrovanDGVRegistryKey = "Messvorgaben_KDSpaltenSicht"
-        Me.grdSpaltenSicht.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.EvrovanMeno
+        Me.grdSpaltenSicht.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdSpaltenSicht.TabIndex = 12
         '
         'grpGlobal
@@ -176,7 +176,7 @@ Partial Class KDVorgabeMesswerte
         Me.grpGlobal.VorgabeKey = ""
         Me.grpGlobal.VorgabeRegistrySection = Basis.Registry.RegistrySection.EvrovanMENO
         Me.grpGlobal.VorgabeSelectedValue = -1
-        Me.grpGlobal.VorgabeTyp = Basis.Vorgaben.VorgabeType.Zahl
+        Me.grpGlobal.VorgabeTyp = Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'grdSpalten
         '
@@ -212,7 +212,7 @@ Partial Class KDVorgabeMesswerte
         Me.grdSpalten.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn7)
         Me.grdSpalten.EvrovanDGVEditColumns = Nothing
         Me.grdSpalten.EvrovanDGVRegistryKey = "Messvorgaben_KDSpalten"
-        Me.grdSpalten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.EvrovanMeno
+        Me.grdSpalten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdSpalten.TabIndex = 12
         '
         'KDVorgabeMesswerte

@@ -371,7 +371,7 @@ Public Class KDELOProvider
             If UtilString.IsStringLeer(Result) Then
                 MsgBox("Sie haben keinen ELO Archivierungsrucker ausgewählt." &
                        vbNewLine & "Bitte auswählen!", MsgBoxStyle.Exclamation, "Kundendienst Archivierung")
-                VorgabeApp.OpenVorgabewerte(VorgabeParentNode.KundenDienst, "Drucken", True, Nothing, VorgabeBaumConfigFile.Standard)
+                VorgabeApp.OpenVorgabewerte(VorgabeParentNode.KundenDienst, "Drucken", True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
                 Result = RegistryStr.GetSetting(RegistrySection.KDPrint, "KDWordDruckELODrucker", "")
             End If
             Return Result

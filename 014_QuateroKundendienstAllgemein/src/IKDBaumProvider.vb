@@ -11,6 +11,8 @@ Public Interface IKDBaumProvider
     Sub ShowAdresse(ByVal SuchAdr As Adresse)
     Sub CreatePopUpMenueBaum()
     Property BearbeitenStatus() As Boolean
+    Sub LoadVorgabewerte()
+    Sub OpenEinstellungenKundendienst()
     ''' <summary>
     ''' Dispose is declared here rather than inherited from IDisposable, so a Using block does
     ''' not accept this interface type.

@@ -132,7 +132,7 @@ Public Class KDChecklisteWarenkorbProvider
     ''' Texts are ordered by ZeilenNr. A repeated ID throws on Add, because the collection is keyed
     ''' by ID.
     ''' </summary>
-    Private Shared Function GetChecklisteBasisTexte(nCheckListenID As Integer) As KDChecklistenBasisTextCollection
+    Public Shared Function GetChecklisteBasisTexte(nCheckListenID As Integer) As KDChecklistenBasisTextCollection
         Dim kdChkLBaseTex As New KDChecklistenBasisTextCollection
         Dim dTbL As DataTable
         Dim dRow As DataRow

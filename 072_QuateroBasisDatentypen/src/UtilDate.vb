@@ -185,6 +185,7 @@ Public Class UtilDate
         Dim von, bis As DateTime
 
         Select Case If(Auswahl, "").Trim()
+            Case "Bis Heute" : von = #1/1/1900# : bis = heute
             Case "Heute" : von = heute : bis = heute
             Case "Morgen" : von = heute.AddDays(1) : bis = von
             Case "Übermorgen" : von = heute.AddDays(2) : bis = von
