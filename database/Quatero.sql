@@ -5278,7 +5278,7 @@ GO
 -- filtered by resource kind (0 = all) and appointment type (0 or the type 'Alle' = all).
 IF OBJECT_ID(N'dbo.pm_Objekte') IS NULL
 CREATE TABLE [dbo].[pm_Objekte] ([RessourceID] INT NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(255) NULL, [AngestelltenNr] INT NULL,
-    [Farbe] INT NULL, [TypID] INT NULL, [SortID] SMALLINT NULL, [Aktiviert] BIT NULL, [GKalenderID] NVARCHAR(255) NULL,
+    [Farbe] INT NULL, [TypID] INT NULL, [SortID] SMALLINT NULL, [Aktiviert] BIT NULL DEFAULT 1, [GKalenderID] NVARCHAR(255) NULL,
     [WerVerID] INT NULL, [ProjektNr] NVARCHAR(50) NULL, [ProjektArt] NVARCHAR(1) NULL)
 GO
 IF OBJECT_ID(N'dbo.pm_Objekttypen') IS NULL
@@ -5877,4 +5877,21 @@ IF OBJECT_ID(N'dbo.Auftrag_Kreditoren_Gegenkonto') IS NULL
 CREATE TABLE [dbo].[Auftrag_Kreditoren_Gegenkonto] (
     [ID] INT IDENTITY(1,1) NOT NULL, [Konto] NVARCHAR(50) NULL, [Bezeichnung] NVARCHAR(255) NULL,
     CONSTRAINT [PK_Auftrag_Kreditoren_Gegenkonto] PRIMARY KEY ([ID]))
+GO
+
+-- System_ModuleUsersLog / System_ModuleUsers (049 RegistrierungOnline): the workplaces that
+-- the licence check counts (a row per computer, and the users logged in on it).
+IF OBJECT_ID(N'dbo.System_ModuleUsersLog') IS NULL CREATE TABLE [dbo].[System_ModuleUsersLog] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [RechnerID] NVARCHAR(50) NULL
+);
+GO
+IF OBJECT_ID(N'dbo.System_ModuleUsers') IS NULL CREATE TABLE [dbo].[System_ModuleUsers] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Computername] NVARCHAR(50) NULL,
+    [Benutzer] NVARCHAR(50) NULL,
+    [RechnerId] NVARCHAR(50) NULL,
+    [Datum] DATETIME NULL,
+    [TransactionID] BIGINT NULL
+);
 GO

@@ -21,6 +21,17 @@ Public Class KreditorBase
         Return adr
     End Function
 
+    ''' <summary>
+    ''' True when this supplier's invoice number stands in KrediVerw_Rechnungen.
+    ''' </summary>
+    Public Shared Function ExistsInDb(ByVal RechNr As String, ByVal LiefNr As Integer) As Boolean
+        Dim cmd As System.Data.SqlClient.SqlCommand = Quatero.Basis.Datenbank.SqlConnect.CreateSqlCommand()
+        cmd.CommandText = "SELECT ID FROM KrediVerw_Rechnungen WHERE RechNr=@RechNr AND LiefNr=@LiefNr"
+        cmd.Parameters.AddWithValue("@RechNr", If(RechNr, ""))
+        cmd.Parameters.AddWithValue("@LiefNr", LiefNr)
+        Return cmd.ExecuteScalar() IsNot Nothing
+    End Function
+
     Public Property RechNr() As String
         Get
             Return m_RechNr

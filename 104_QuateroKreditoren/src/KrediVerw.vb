@@ -4,6 +4,7 @@ Imports Quatero.Basis.Forms
 Public Enum KrediVerwAnsicht
     Kreditorübersicht
     Zahlungsausgang
+    ListenDrucken
 End Enum
 
 ''' <summary>
@@ -15,6 +16,7 @@ Public Class KrediVerw
 
     Private Shared m_KrediVerw As KrediVerw
     Private ReadOnly panelFormHolder As New Quatero.Controls.SubFormHolder
+    Private ReadOnly Menü As New ToolStrip
 
     ''' <summary>Reuses the open window; a new one is built only if none is open.</summary>
     Public Shared Function Create() As KrediVerw
@@ -28,13 +30,42 @@ Public Class KrediVerw
         Me.Text = "Kreditoren"
         panelFormHolder.Dock = DockStyle.Fill
         Me.Controls.Add(panelFormHolder)
+        ' The views of the window, as the debtors' window has them.
+        Menü.Items.Add("Kreditoren", Nothing, Sub() LoadAnsicht(KrediVerwAnsicht.Kreditorübersicht))
+        Menü.Items.Add("Zahlungsausgang", Nothing, Sub() ZahlungsausgangÖffnen())
+        Dim Listen As New ToolStripDropDownButton("Listen drucken")
+        For Each Liste As KrediVerwDruckEingangsliste.ListenArt In [Enum].GetValues(GetType(KrediVerwDruckEingangsliste.ListenArt))
+            Dim Art As KrediVerwDruckEingangsliste.ListenArt = Liste
+            Listen.DropDownItems.Add(Liste.ToString, Nothing, Sub() LoadAnsicht(KrediVerwAnsicht.ListenDrucken, Liste:=Art))
+        Next
+        Menü.Items.Add(Listen)
+        Menü.Items.Add("Einstellungen", Nothing, Sub() EinstellungenÖffnen())
+        Me.Controls.Add(Menü)
+    End Sub
+
+    Private Sub KrediVerw_Load(sender As Object, e As EventArgs) Handles Me.Load
+        If panelFormHolder.SubForm Is Nothing Then LoadAnsicht(KrediVerwAnsicht.Kreditorübersicht)
+    End Sub
+
+    ''' <summary>The payment view, for the invoices chosen in the payment selection.</summary>
+    Private Sub ZahlungsausgangÖffnen()
+        Using Eingrenzung As New KrediVerwZahlEingrenzung
+            If Eingrenzung.ShowDialog(Me) = DialogResult.OK Then LoadAnsicht(KrediVerwAnsicht.Zahlungsausgang, Filter:=Eingrenzung.GetFilter())
+        End Using
+    End Sub
+
+    Private Sub EinstellungenÖffnen()
+        Using Vorgaben As New KrediVerwVorgabeUebersicht
+            Vorgaben.ShowDialog(Me)
+        End Using
     End Sub
 
     Public Sub LoadAnsicht(ByVal Ansicht As KrediVerwAnsicht,
                            Optional ByVal RechNr As String = Nothing,
                            Optional ByVal LiefNr As String = Nothing,
                            Optional ByVal NeuLaden As Boolean = True,
-                           Optional ByVal Filter As KrediFilter = Nothing)
+                           Optional ByVal Filter As KrediFilter = Nothing,
+                           Optional ByVal Liste As KrediVerwDruckEingangsliste.ListenArt = KrediVerwDruckEingangsliste.ListenArt.Rechnungseingangsliste)
         Select Case Ansicht
             Case KrediVerwAnsicht.Kreditorübersicht
                 Dim uebersicht As Krediuebersicht = TryCast(panelFormHolder.SubForm, Krediuebersicht)
@@ -45,6 +76,8 @@ Public Class KrediVerw
                 End If
             Case KrediVerwAnsicht.Zahlungsausgang
                 panelFormHolder.SubForm = New KrediVerwZahlungsausgang(If(Filter, New KrediFilter), NeuLaden)
+            Case KrediVerwAnsicht.ListenDrucken
+                panelFormHolder.SubForm = New KrediVerwDruckEingangsliste(Liste)
         End Select
     End Sub
 

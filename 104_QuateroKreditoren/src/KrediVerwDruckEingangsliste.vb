@@ -246,7 +246,7 @@ Public Class KrediVerwDruckEingangsliste
             xlcon.FeldFormatColl = FeldFormatColl
 
             'Ausgeblendete Spalten lesen
-            xlcon.InvisibleColsColl = grdAuswahl.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.ColumnNames)
+            xlcon.InvisibleColsColl = grdAuswahl.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.Name)
 
             xlcon.NewWorkbook(Nothing)
             xlcon.Export(CType(bs.DataSource, DataTable), True)

@@ -171,7 +171,7 @@ Partial Class KrediVerwGutschriftAuswahl
         Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn9)
         Me.grdAuswahl.EvrovanDGVEditColumns = Nothing
         Me.grdAuswahl.EvrovanDGVRegistryKey = "KrediVerwZA_grdGsauswahl"
-        Me.grdAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Individuell
+        Me.grdAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdAuswahl.TabIndex = 1
         '
         'GroupBox2

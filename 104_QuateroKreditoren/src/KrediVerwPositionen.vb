@@ -23,8 +23,10 @@ Public Class KrediVerwPositionen
 
     Public Sub ShowPositionen(ByVal RechNr As String, ByVal LiefNr As Integer)
 
-        Dim TableAdapter As New tblKrediVerw_PositionenTableAdapters.KrediVerw_Positionen_ViewTableAdapter
-        Dim Table As tblKrediVerw_Positionen.KrediVerw_Positionen_ViewDataTable = TableAdapter.GetDataByRechNrAndLiefNr(RechNr, LiefNr)
+        ' The data layer's adapters get the program's connection before they are used.
+        Allgemein.DBConnect.SetDBConnectString(KrediConnect.SqlConnector.GetConnectionString())
+        Dim TableAdapter As New tblKrediVerw_PositionenTableAdapters.KrediVerw_PositionenTableAdapter
+        Dim Table As tblKrediVerw_Positionen.KrediVerw_PositionenDataTable = TableAdapter.GetDataForViewByRechNrAndLiefNr(RechNr, LiefNr)
 
         ' Unbinding first rebuilds the columns from the new table before they are looked up by
         ' name below.

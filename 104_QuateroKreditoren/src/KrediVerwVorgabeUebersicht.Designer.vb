@@ -78,7 +78,7 @@ Partial Class KrediVerwVorgabeUebersicht
         Me.cmbAnsichtOption.Name = "cmbAnsichtOption"
         Me.cmbAnsichtOption.Size = New System.Drawing.Size(171, 21)
         Me.cmbAnsichtOption.TabIndex = 31
-        Me.cmbAnsichtOption.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Int32_
+        Me.cmbAnsichtOption.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbAnsichtOption.VorgabeDefaultValue = "1"
         Me.cmbAnsichtOption.VorgabeInfoText = "Legt fest was beim Öffnen der Kreditoren geladen werden soll."
         Me.cmbAnsichtOption.VorgabeKey = "KrediVerw_UebersichtAnsichtOption"

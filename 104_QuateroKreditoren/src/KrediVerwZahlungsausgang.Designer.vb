@@ -267,7 +267,7 @@ Partial Class KrediVerwZahlungsausgang
         Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn45)
         Me.grdAuswahl.EvrovanDGVEditColumns = Nothing
         Me.grdAuswahl.EvrovanDGVRegistryKey = "KrediVerwZA_grdKrediauswahl"
-        Me.grdAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.CustomRegisrtyKey
+        Me.grdAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdAuswahl.EvrovanEnableSystemContextMenu = False
         Me.grdAuswahl.TabIndex = 0
         '

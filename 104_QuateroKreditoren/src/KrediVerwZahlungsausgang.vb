@@ -79,8 +79,8 @@ Public Class KrediVerwZahlungsausgang
         cmbmcMindkonto.Text = FiBuKonten.GetKreditorFiBuKonto(Allgemein.KreditorEvrovanKonto.ZahlungsMinderung, "")
 
         ' Rights are read once here; the menu items and their handlers both use these flags.
-        _Zugriffsrecht_ZahlungGesperrt_Setzen = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.PC_KrediSperren, False)
-        _Zugriffsrecht_ZahlungGesperrt_Entfernen = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.PC_KrediEntsperren, False)
+        _Zugriffsrecht_ZahlungGesperrt_Setzen = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Kreditoren_ZahlungGesperrt_Setzen, False)
+        _Zugriffsrecht_ZahlungGesperrt_Entfernen = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Kreditoren_ZahlungGesperrt_Entfernen, False)
     End Sub
 
     Private Sub ShowData(ByVal NeuLaden As Boolean)
@@ -319,7 +319,7 @@ Public Class KrediVerwZahlungsausgang
             ExCon.FeldFormatColl = FeldFormatColl
             ' Columns hidden in the grid are left out of the export. The whole bound table is
             ' exported, not only the selected rows.
-            ExCon.InvisibleColsColl = grdAuswahl.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.Collection)
+            ExCon.InvisibleColsColl = grdAuswahl.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.Name)
             ExCon.NewWorkbook(Nothing)
             ExCon.Export(CType(bs.DataSource, DataTable), True)
 
@@ -590,7 +590,7 @@ Public Class KrediVerwZahlungsausgang
 
             SkontoBetrag = UtilDouble.NZ(Row("SkontoVorschlag"))
 
-            If (Ansicht = BankDTAUS.Ansicht.Überweisungssatz) Then
+            If (Ansicht = BankDTAUS.Ansicht.KreditorenUeberweisung) Then
                 Dim sSkontoProz As String = " (" & strSkontoProz & "% Sk.) "
                 strVerwend2 = Kreditor.GetVerwendungszweck(Kreditor.KrediVerwendungszweck.Verwendungszweck2, strRechnrNr, strLiefNr, Kreditor.KrediVerwendungszweck.Verwendungszweck2)
                 strVerwend = ""
@@ -648,7 +648,7 @@ Public Class KrediVerwZahlungsausgang
         Dim ÜberweisungenÜberDruckengine As Boolean
 
         'Keine Buchung verlangt
-        If (DatenAufbereiten(BankDTAUS.Ansicht.Überweisungssatz, Vorlage, True, ÜberweisungenÜberDruckengine) = False) Then
+        If (DatenAufbereiten(BankDTAUS.Ansicht.KreditorenUeberweisung, Vorlage, True, ÜberweisungenÜberDruckengine) = False) Then
             Return False
         End If
 
@@ -672,7 +672,7 @@ Public Class KrediVerwZahlungsausgang
     End Function
 
     Private Function DTAUSschreiben() As Boolean
-        Const DTAUSAnsicht As BankDTAUS.Ansicht = BankDTAUS.Ansicht.DTAUS
+        Const DTAUSAnsicht As BankDTAUS.Ansicht = BankDTAUS.Ansicht.Kreditoren
         Const IsOneTime As Boolean = False
         Dim Vorlage As Integer = -1
         Dim ÜberweisungenÜberDruckengine As Boolean = False
@@ -911,7 +911,7 @@ Public Class KrediVerwZahlungsausgang
     End Sub
 
     Protected Sub popUp_LetzteBuchungen_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim NewFblgAänderungAbfrage As New LetzteBuchungen(Quatero.FiBu.LetzteBuchungen.Ansicht.LetzteBuchungen)
+        Dim NewFblgAänderungAbfrage As New LetzteBuchungen(Quatero.FiBu.LetzteBuchungen.Ansicht.Kreditorbuchungen)
         Dim discard As DialogResult = NewFblgAänderungAbfrage.ShowDialog()
         ' The list is reloaded only when the dialog returns OK.
         If (discard = System.Windows.Forms.DialogResult.OK) Then

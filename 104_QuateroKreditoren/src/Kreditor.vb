@@ -45,6 +45,7 @@ Public Class Kreditor
     Private m_UST As Double
     Private m_Kommission As String
     Private m_RechBetrag As Double
+    Private m_OPBetrag As Double
     Private Shared _CurrentAnzeigeAdressForm
 
     ''' <summary>
@@ -320,6 +321,11 @@ Public Class Kreditor
         Else
             Return 0
         End If
+    End Function
+
+    Overloads Function GetOPBetrag() As Double
+        ' As GetOPBetragOhneSkontoV, with the discount suggestion counted in.
+        Return UtilDouble.NZ(GetWertZurRechnung("SELECT ISNULL(SUM(Betrag), 0) * -1 FROM KrediVerw_Buchungen WHERE OPBerechnung=1 AND RechNr=@RechNr AND LiefNr=@LiefNr"))
     End Function
 
     Function GetRechBetrag() As Double
@@ -616,6 +622,15 @@ Public Class Kreditor
         End Get
         Set(ByVal Value As String)
             m_Kommission = Value
+        End Set
+    End Property
+
+    Property OPBetrag() As Double
+        Get
+            Return m_OPBetrag
+        End Get
+        Set(ByVal Value As Double)
+            m_OPBetrag = Value
         End Set
     End Property
 

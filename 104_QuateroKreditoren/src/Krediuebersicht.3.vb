@@ -271,8 +271,8 @@ Partial Public Class Krediuebersicht
         End If
 
         ' Both rights and the default lock flag are read once when the form loads.
-        Me._Zugriffsrecht_ZahlungGesperrt_Setzen = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.KreditorenRechnungSperrenBerechtigung, False)
-        Me._Zugriffsrecht_ZahlungGesperrt_Entfernen = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.KreditorenRechnungEntsperrenBerechtigung, False)
+        Me._Zugriffsrecht_ZahlungGesperrt_Setzen = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Kreditoren_ZahlungGesperrt_Setzen, False)
+        Me._Zugriffsrecht_ZahlungGesperrt_Entfernen = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Kreditoren_ZahlungGesperrt_Entfernen, False)
         Me._DefaultZahlungGesperrt = VorgabeBool.GetVorgabewert("KrediDefault_ZahlungGesperrt", False)
 
     End Sub

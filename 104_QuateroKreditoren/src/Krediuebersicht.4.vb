@@ -95,8 +95,8 @@ Partial Public Class Krediuebersicht
 
                     ' Intra-community and domestic net suppliers get 0 % VAT. Any other supplier
                     ' gets their own rate, or the full rate when their rate is not above 0.
-                    If tmpAdr.GetMwstOption = AdrMwSt.Innengemeinschaftlich OrElse _
-                       tmpAdr.GetMwstOption = AdrMwSt.Nettobundesrepublik Then
+                    If tmpAdr.GetMwstOption = AdrMwSt.OhneMwSt OrElse _
+                       tmpAdr.GetMwstOption = AdrMwSt.Para13b Then
                         cmbUstSatz.Text = 0
                     ElseIf tmpAdr.MwStSatz > 0 Then
                         cmbUstSatz.Text = tmpAdr.MwStSatz

@@ -39,7 +39,7 @@ Public Class AdrBaumTests
         Assert.Equal(naechste.Nummer, adr.GetNextAdresse().Nummer)
     End Sub
 
-    <Fact(Skip:="046: BilderCore's image lists (BilderCore.resx) are missing, so App.Bilder fails in AdrBaum's constructor and the address window cannot open")>
+    <Fact>
     Public Sub Adressfenster_ZeigtAdresseImBaumMitGrunddaten()
         Dim adr = NeueAdresse("Fenster")
         Dim frm = AdrMain.CreateAdressenNeuÖffnen()

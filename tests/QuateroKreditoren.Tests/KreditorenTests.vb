@@ -1,0 +1,166 @@
+Imports Quatero.Basis
+Imports Quatero.Basis.Datenbank
+Imports Quatero.Kreditoren
+Imports Quatero.Kreditoren.Allgemein
+Imports Xunit
+
+''' <summary>
+''' The creditors' window as the main program opens it (KrediVerw.Create): an incoming invoice
+''' entered and booked in its open-item view, paid through the payment list, and the rules of the
+''' open amount the views rest on.
+''' </summary>
+<Collection("Datenbank")>
+Public Class KreditorenTests
+
+    Private Shared ReadOnly Access As New Microsoft.Office.Interop.Access.Application
+    Private Shared Nummer As Integer = 1000
+
+    Public Sub New()
+        ' The Access front end that opens the creditors hands in its application; its macros give
+        ' the connection and the document numbers.
+        If App.AccessApplication IsNot Access Then
+            Dim Verbindung As String = SqlConnect.GetConnectionString()
+            Access.Makros("AccessGetADOConnection") = Function(args) CObj(Verbindung)
+            Access.Makros("KreditorenBelegNummer") = Function(args) CObj("KB-" & Threading.Interlocked.Increment(Nummer))
+            App.AccessApplication = Access
+        End If
+    End Sub
+
+    Private Shared Sub Sql(text As String)
+        Dim cmd = SqlConnect.CreateSqlCommand()
+        cmd.CommandText = text
+        cmd.ExecuteNonQuery()
+    End Sub
+
+    Private Shared Function Feld(Of C As Control)(f As Control, name As String) As C
+        Return DirectCast(f.Controls.Find(name, True).First(), C)
+    End Function
+
+    ''' <summary>Types into a field and leaves it, so its binding takes the value as on Tab.</summary>
+    Private Shared Sub Eingeben(f As Control, name As String, text As String)
+        Dim c = Feld(Of Control)(f, name)
+        c.Text = text
+        For Each b As Binding In c.DataBindings
+            b.WriteValue()
+        Next
+    End Sub
+
+    Private Shared Sub Lieferant(nr As Integer, name As String)
+        Sql("INSERT INTO Adressen (Nummer, SuchName, Name1, Gruppe) VALUES (" & nr & ", '" & name & "', '" & name & "', 3)")
+    End Sub
+
+    ''' <summary>A booked invoice as Krediuebersicht saves one: its row and its invoice booking.</summary>
+    Private Shared Function Rechnung(rechNr As String, liefNr As Integer, betrag As Double, Optional skontoSatz As Double = 0,
+                                     Optional art As KreditorEvrovanKonto = KreditorEvrovanKonto.Eingangsrechnung) As Kreditor
+        Dim cmd = SqlConnect.CreateSqlCommand()
+        cmd.CommandText = "INSERT INTO KrediVerw_Rechnungen (RechNr, LiefNr, RechDatum, ValutaDatum, BelegNr, Bankeinzug, SkontoZiel, ZahlZiel, SkontoSatz, Hauswährung, Druckwährung, FiBuGebucht, UST, ZahlungGesperrt) " &
+            "VALUES (@RechNr, @LiefNr, @Heute, @Heute, @RechNr, 0, 10, 30, @Skonto, 'EUR', 'EUR', 0, 19, 0)"
+        cmd.Parameters.AddWithValue("@RechNr", rechNr)
+        cmd.Parameters.AddWithValue("@LiefNr", liefNr)
+        cmd.Parameters.AddWithValue("@Heute", Date.Today)
+        cmd.Parameters.AddWithValue("@Skonto", skontoSatz)
+        cmd.ExecuteNonQuery()
+        Dim k As New Kreditor(rechNr, liefNr)
+        k.BuchungEintragen(art, betrag, "3400", Date.Today, "")
+        Return k
+    End Function
+
+    <Fact>
+    Public Sub EineEingangsrechnungWirdImKreditorenfensterAngelegtUndGebucht()
+        Sql("INSERT INTO Währungen (WKZID, WKZ, FaktorEUR, DINWKZ) VALUES (1, 'EUR', 1, 'EUR')")
+        Lieferant(70010, "Heizung Huber")
+        Dim verw As KrediVerw = KrediVerw.Create()
+        verw.Show()
+        Try
+            Feld(Of Button)(verw, "btnAnlegen").PerformClick()
+            Eingeben(verw, "txtLiefNr", "70010")
+            Eingeben(verw, "txtRechNr", "ER-4711")
+            Eingeben(verw, "txtRechDatum", Date.Today.ToShortDateString())
+            Eingeben(verw, "txtValutaDatum", Date.Today.ToShortDateString())
+            Eingeben(verw, "txtZahlziel", "30")
+            Eingeben(verw, "txtSkontoziel", "10")
+            Eingeben(verw, "txtSkontosatz", "2")
+            Eingeben(verw, "cmbDruckWährung", "EUR")
+            Eingeben(verw, "txtBetrag", "119")
+            Feld(Of Button)(verw, "btnFunktionen").PerformClick()
+
+            Dim k As New Kreditor("ER-4711", 70010)
+            k.Nachlesen()
+            Assert.False(String.IsNullOrEmpty(k.BelegNr))
+            Assert.Equal(30, k.Zahlziel)
+            Assert.Equal(119, k.GetRechBetrag())
+            Assert.Equal(119, k.GetOPBetrag())
+            Assert.Equal(-119, k.GetBuchungsSumme(KreditorEvrovanKonto.Eingangsrechnung))
+            ' After saving, the view shows the new invoice in its list.
+            Dim liste = Feld(Of DataGridView)(verw, "grdOPs")
+            Assert.Contains(liste.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells("RechNr").Value) = "ER-4711")
+        Finally
+            verw.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EineAusgewählteRechnungWirdMitSkontoBezahlt()
+        Lieferant(70020, "Sanitär Sommer")
+        Dim k = Rechnung("ER-20", 70020, 500, skontoSatz:=2)
+        Dim filter As New KrediFilter With {.VonLiefNr = 70020, .BisLiefNr = 70020}
+        ' As the payment view does: fill the list, tick the invoice, save, book.
+        Dim liste As SqlConnectResult = KrediConnect.GetKreditoren_ZahlungGefiltert(filter, True)
+        Dim zeile = liste.DataTable.Rows.Cast(Of DataRow).Single()
+        Assert.Equal({500D, 490D, 10D}, {CDec(zeile("OPBetrag")), CDec(zeile("Zahlbetrag")), CDec(zeile("Skonto"))})
+        zeile("Auswahl") = True
+        liste.SaveChanges()
+        Assert.True(KrediConnect.Kreditoren_ZahlungsausgangBuchen(Date.Today, "1200", "3736", "3700", KrediConnect.KrediZahlTyp.DirektGebucht, "Bank"))
+
+        Assert.Equal(0, k.GetOPBetrag())
+        Assert.Equal(490, k.GetSummeZahlbetragGutschriftVerbucht())
+        Assert.Empty(KrediConnect.GetKreditoren_ZahlungGefiltert(filter, True).DataTable.Rows)
+    End Sub
+
+    <Fact>
+    Public Sub EinGesperrtesOderUnausgewähltesRechnungWirdNichtBezahlt()
+        Lieferant(70030, "Elektro Eder")
+        Dim gesperrt = Rechnung("ER-30", 70030, 100)
+        Dim offen = Rechnung("ER-31", 70030, 200)
+        Sql("UPDATE KrediVerw_Rechnungen SET ZahlungGesperrt = 1 WHERE RechNr = 'ER-30'")
+        Dim filter As New KrediFilter With {.VonLiefNr = 70030, .BisLiefNr = 70030, .ZahlungGesperrt = KrediFilterZahlungGesperrt.NichtGesperrt}
+        Dim liste = KrediConnect.GetKreditoren_ZahlungGefiltert(filter, True)
+        Assert.Equal({"ER-31"}, liste.DataTable.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("RechNr"))))
+        ' Nothing ticked: the run books nothing.
+        KrediConnect.Kreditoren_ZahlungsausgangBuchen(Date.Today, "1200", "3736", "3700", KrediConnect.KrediZahlTyp.DirektGebucht, "Bank")
+        Assert.Equal({100.0, 200.0}, {gesperrt.GetOPBetrag(), offen.GetOPBetrag()})
+    End Sub
+
+    <Fact>
+    Public Sub DerSkontovorschlagMindertDenOffenenBetragNurInDerSkontofrist()
+        Lieferant(70040, "Dach Dorn")
+        Dim inFrist = Rechnung("ER-40", 70040, 1000, skontoSatz:=3)
+        Dim abgelaufen = Rechnung("ER-41", 70040, 1000, skontoSatz:=3)
+        Sql("UPDATE KrediVerw_Rechnungen SET ValutaDatum = DATEADD(day, -30, ValutaDatum) WHERE RechNr = 'ER-41'")
+        KrediAllgemeinConnect.Kreditoren_SkontoVorschlagBuchen("", -1, False)
+        Assert.Equal({970.0, 1000.0}, {inFrist.GetOPBetrag(), abgelaufen.GetOPBetrag()})
+        Assert.Equal(1000, inFrist.GetOPBetragOhneSkontoV())
+        ' Switching the setting off takes the suggestions out again.
+        KrediAllgemeinConnect.Kreditoren_SkontoVorschlagBuchen("", -1, True)
+        Assert.Equal(1000, inFrist.GetOPBetrag())
+    End Sub
+
+    <Fact>
+    Public Sub GutschriftUndRechnungTragenIhrVorzeichenNachDerBuchungsart()
+        Lieferant(70050, "Fliesen Fink")
+        ' The amount's own sign does not count: an invoice is stored negative, a credit note positive.
+        Dim rech = Rechnung("ER-50", 70050, 80)
+        Dim gs = Rechnung("GS-50", 70050, -80, art:=KreditorEvrovanKonto.Gutschrift)
+        Assert.Equal(80, rech.GetOPBetrag())
+        Assert.Equal(-80, gs.GetOPBetrag())
+        Assert.Equal(-80, gs.GetRechBetrag())
+        Assert.True(gs.IsGutschrift())
+    End Sub
+
+End Class
+
+''' <summary>One SQL Server stand-in for all test classes.</summary>
+<CollectionDefinition("Datenbank")>
+Public Class DatenbankCollection
+    Implements ICollectionFixture(Of ServerFixture)
+End Class
