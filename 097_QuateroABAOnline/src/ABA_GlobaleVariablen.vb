@@ -43,27 +43,27 @@ Public Class VorgabenVerwalten
     ''' </summary>
     Public Shared Sub OpenVorgabewerteABAOnlineDialog()
         If VorgabeApp.IsProgramOptionsNeuAktiv Then
-            Dim ParentMenuItem As VorgabeParentNode = VorgabeParentNode.ABA_Online
-            If ProgrammModus.ProgrammModulModus = ProgrammModulModusTyp.RegieAppBuero Then
-                VorgabeApp.OpenProgramOptions(ParentMenuItem.ToString, "Vorgaben",
-                                              "Globale Einstellungen", Nothing, True, Nothing, VorgabenOptionOptions.X0_Treeview)
-            ElseIf ProgrammModus.ProgrammModulModus = ProgrammModulModusTyp.ERP_Verwaltung Then
-                VorgabeApp.OpenProgramOptions(ParentMenuItem.ToString, "Vorgaben",
-                                              "Globale Einstellungen", Nothing, True, Nothing, VorgabenOptionOptions.X6_Treeview)
+            Dim ParentMenuItem As VorgabeParentNode = VorgabeParentNode.Onlineaufträge
+            If App.ProgrammModus.ProgrammModulModus = ProgrammModulModusTyp.RegieAppBuero Then
+                ProgramOptionsAufruf.OpenProgramOptions(ParentMenuItem.ToString, "Vorgaben",
+                                              "Globale Einstellungen", Nothing, True, Nothing, ProgramOptionsNavBaum.Evrovan)
+            ElseIf App.ProgrammModus.ProgrammModulModus = ProgrammModulModusTyp.ERP_Verwaltung Then
+                ProgramOptionsAufruf.OpenProgramOptions(ParentMenuItem.ToString, "Vorgaben",
+                                              "Globale Einstellungen", Nothing, True, Nothing, ProgramOptionsNavBaum.Onlineaufträge)
             Else
-                VorgabeApp.OpenProgramOptions(ParentMenuItem.ToString, "Vorgaben",
-                                              "Globale Einstellungen", Nothing, True, Nothing, VorgabenOptionOptions.X0_Treeview)
+                ProgramOptionsAufruf.OpenProgramOptions(ParentMenuItem.ToString, "Vorgaben",
+                                              "Globale Einstellungen", Nothing, True, Nothing, ProgramOptionsNavBaum.Evrovan)
             End If
         Else
-            If ProgrammModus.ProgrammModulModus = ProgrammModulModusTyp.RegieAppBuero Then
-                VorgabeApp.OpenVorgabewerte(VorgabeParentNode.ABA_Online, "quatero Webservice",
-                                            True, Nothing, VorgabeBaumConfigFile.buero_xml)
-            ElseIf ProgrammModus.ProgrammModulModus = ProgrammModulModusTyp.ERP_Verwaltung Then
-                VorgabeApp.OpenVorgabewerte(VorgabeParentNode.ABA_Online, "quatero Webservice",
-                                            True, Nothing, VorgabeBaumConfigFile.erp_xml)
+            If App.ProgrammModus.ProgrammModulModus = ProgrammModulModusTyp.RegieAppBuero Then
+                VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Onlineaufträge, "quatero Webservice",
+                                            True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigOnlineaufträge)
+            ElseIf App.ProgrammModus.ProgrammModulModus = ProgrammModulModusTyp.ERP_Verwaltung Then
+                VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Onlineaufträge, "quatero Webservice",
+                                            True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigOnlineaufträge)
             Else
-                VorgabeApp.OpenVorgabewerte(VorgabeParentNode.ABA_Online, "quatero Webservice",
-                                            True, Nothing, VorgabeBaumConfigFile.standard_xml)
+                VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Onlineaufträge, "quatero Webservice",
+                                            True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
             End If
         End If
 
@@ -165,7 +165,7 @@ Public Class DruckFunktionen
     ''' </summary>
     Private Sub LagerKlasseBesetzen(ByVal clsLager As Buchen, ByVal Elementerow As DataRow, ByVal BuchMenge As Double)
         If BuchMenge > 0 Then
-            clsLager.BuchungsArt = Buchen.BuchArt.Verkauf
+            clsLager.BuchungsArt = Buchen.BuchArt.Abgang
         Else
             clsLager.BuchungsArt = Buchen.BuchArt.Zugang
         End If
@@ -186,28 +186,28 @@ Public Class DruckFunktionen
     Private Sub DebitorenBuchen(Optional ByVal Bemerkung As String = "")
         Try
             If UtilString.IsStringLeer(Bemerkung) Then Bemerkung = "Regierechnung"
-            Dim dtTBug As DataTable = SqlConnector.GetData("Select * FROM KleinteilKopf WHERE (Art=1 Or Art=3 Or Art=7) And Nummer='" & SqlText(Me.m_VorgangNummer) & "'")
+            Dim dtTBug As DataTable = RegieDaten.RegieAuftrag.SqlConnector.GetData("Select * FROM KleinteilKopf WHERE (Art=1 Or Art=3 Or Art=7) And Nummer='" & SqlText(Me.m_VorgangNummer) & "'")
 
             If dtTBug.Rows.Count > 0 Then
                 Dim w = "ProgID='" & GetProgId() & "' AND VorgangNr='" & SqlText(Me.m_VorgangNummer) & "'"
                 'Mwsteinnahme = Fusion von Material und Lohn
-                Dim dblMWStSatz As Double = UtilDouble.NZ(SqlConnector.DLookUp("Menge", "TmpRegieDrucktabelle", w & " AND ControlString='RA_MWST'"), 0) * 100
+                Dim dblMWStSatz As Double = UtilDouble.NZ(RegieDaten.RegieAuftrag.SqlConnector.DLookUp("Menge", "TmpRegieDrucktabelle", w & " AND ControlString='RA_MWST'"), 0) * 100
                 Dim mwsteinnahme As Double = UtilDouble.NZ(Me.m_GesamtMwst, 0)
                 Dim debetbetrag As Double = UtilDouble.NZ(Me.m_GesamtBetrag, 0)
                 ' Print values are stored with a decimal point, which is swapped for a comma
                 ' before conversion: "250.00" becomes "250,00".
-                Dim UmsatzErloseNetto As Double = UtilDouble.NZ(SqlConnector.DLookUp("DruckWert", "TmpRegieDrucktabelle_Teilwerte", w & " AND Art='Material_Netto'").Replace(".", ","), 0)
-                Dim UmsatzErloseNetto2 As Double = UtilDouble.NZ(SqlConnector.DLookUp("DruckWert", "TmpRegieDrucktabelle_Teilwerte", w & " AND Art='Lohn_Netto'").Replace(".", ","), 0)
+                Dim UmsatzErloseNetto As Double = UtilDouble.NZ(RegieDaten.RegieAuftrag.SqlConnector.DLookUp("DruckWert", "TmpRegieDrucktabelle_Teilwerte", w & " AND Art='Material_Netto'").Replace(".", ","), 0)
+                Dim UmsatzErloseNetto2 As Double = UtilDouble.NZ(RegieDaten.RegieAuftrag.SqlConnector.DLookUp("DruckWert", "TmpRegieDrucktabelle_Teilwerte", w & " AND Art='Lohn_Netto'").Replace(".", ","), 0)
                 ' These three amounts are always passed as zero.
                 Dim newUmsatzErloseNetto As Double = 0.0
                 Dim newUmsatzErloseNetto2 As Double = 0.0
                 Dim newUmsatzErloseNetto17 As Double = 0.0
-                Dim bankeinzug As Boolean = CBool(SqlConnector.DLookUp("BankEinzung", "Adressen",
+                Dim bankeinzug As Boolean = CBool(RegieDaten.RegieAuftrag.SqlConnector.DLookUp("BankEinzung", "Adressen",
                                                                        "Nummer=" & dtTBug.Rows(0)("KundenNummer") & " AND Gruppe=" & dtTBug.Rows(0)("Gruppe")))
                 ' The Anfahrt amount is the material part plus the labour part, taken from the
                 ' END_ print values.
-                Dim IstanfahrtNetto As Double = UtilDouble.NZ(SqlConnector.DLookUp("DruckWert", "TmpRegieDrucktabelle_Teilwerte", w & " AND Art='END_Material_Netto_DW'").Replace(".", ","), 0) + UtilDouble.NZ(SqlConnector.DLookUp("DruckWert", "TmpRegieDrucktabelle_Teilwerte", w & " AND Art='END_Lohn_Netto_DW'").Replace(".", ","), 0)
-                Dim IstanfahrtBrutto As Double = UtilDouble.NZ(SqlConnector.DLookUp("DruckWert", "TmpRegieDrucktabelle_Teilwerte", w & " AND Art='END_Material_Brutto_DW'").Replace(".", ","), 0) + UtilDouble.NZ(SqlConnector.DLookUp("DruckWert", "TmpRegieDrucktabelle_Teilwerte", w & " AND Art='END_Lohn_Brutto_DW'").Replace(".", ","), 0)
+                Dim IstanfahrtNetto As Double = UtilDouble.NZ(RegieDaten.RegieAuftrag.SqlConnector.DLookUp("DruckWert", "TmpRegieDrucktabelle_Teilwerte", w & " AND Art='END_Material_Netto_DW'").Replace(".", ","), 0) + UtilDouble.NZ(RegieDaten.RegieAuftrag.SqlConnector.DLookUp("DruckWert", "TmpRegieDrucktabelle_Teilwerte", w & " AND Art='END_Lohn_Netto_DW'").Replace(".", ","), 0)
+                Dim IstanfahrtBrutto As Double = UtilDouble.NZ(RegieDaten.RegieAuftrag.SqlConnector.DLookUp("DruckWert", "TmpRegieDrucktabelle_Teilwerte", w & " AND Art='END_Material_Brutto_DW'").Replace(".", ","), 0) + UtilDouble.NZ(RegieDaten.RegieAuftrag.SqlConnector.DLookUp("DruckWert", "TmpRegieDrucktabelle_Teilwerte", w & " AND Art='END_Lohn_Brutto_DW'").Replace(".", ","), 0)
                 Dim dWaehrung = Waehrung.GetWaehrung(CByte(dtTBug.Rows(0)("Druckwährung")))
                 Dim DebitorenAllgemein As New Quatero.Debitoren.Allgemein.DebiAllgemeinConnect
 
@@ -238,7 +238,7 @@ Public Class DruckFunktionen
     Private Sub LagerBuchen(ByVal DP As Druckengine.clsBaseLLDatenProvider)
         Try
             'Kopfdaten Holen
-            Dim dtTblAuftragKopfdaten As DataTable = SqlConnector.GetData("SELECT * FROM KleinteilKopf WHERE Nummer='" & SqlText(Me.m_VorgangNummer) & "'")
+            Dim dtTblAuftragKopfdaten As DataTable = RegieDaten.RegieAuftrag.SqlConnector.GetData("SELECT * FROM KleinteilKopf WHERE Nummer='" & SqlText(Me.m_VorgangNummer) & "'")
 
             If UtilString.NZ(dtTblAuftragKopfdaten.Rows(0)("Art") = 2 _
                             Or UtilString.NZ(dtTblAuftragKopfdaten.Rows(0)("Art")) = 1 _
@@ -250,8 +250,8 @@ Public Class DruckFunktionen
                 ' any stock movement.
                 If UtilString.NZ(dtTblAuftragKopfdaten.Rows(0)("Art")) = 4 And UtilBool.NZ(dtTblAuftragKopfdaten.Rows(0)("LagerBuchen")) Then
                     Dim response As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Möchten Sie die Artikel der Gutschrift wieder in das Lager buchen",
-                                                                       EvrovanMsgBoxStyle.YesNo, "Buchen", "Nicht buchen", "RechnungDruck", "Buchen", "Lagerbuchen")
-                    If response = EvrovanMsgBoxResult.Yes Then
+                                                                       EvrovanMsgBoxStyle.ButtonYesNo, "Buchen", "Nicht buchen", "RechnungDruck", "Buchen", "Lagerbuchen")
+                    If response = EvrovanMsgBoxResult.EvrovanYes Then
                     Else
                         Exit Sub
                     End If
@@ -259,14 +259,14 @@ Public Class DruckFunktionen
 
                 ' Only lines not yet booked are loaded, so running this again after a reprint does
                 ' not book a line twice.
-                Dim dtTBug As DataTable = SqlConnector.GetData("SELECT * FROM KleinteilElemente WHERE KopfNummer='" & SqlText(Me.m_VorgangNummer) & "' AND LagerGebucht=0 ORDER BY LaufendeNummer")
+                Dim dtTBug As DataTable = RegieDaten.RegieAuftrag.SqlConnector.GetData("SELECT * FROM KleinteilElemente WHERE KopfNummer='" & SqlText(Me.m_VorgangNummer) & "' AND LagerGebucht=0 ORDER BY LaufendeNummer")
                 Dim MyLager As New Buchen(True)
 
-                Dim DruckLager As New Drucken(Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucker, 1)
+                Dim DruckLager As New Lager.Drucken(Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken, 1)
 
                 Dim bRet As Boolean
 
-                Dim Protokolle As New Drucken.LagerProtokolle()
+                Dim Protokolle As New Lager.Drucken.LagerProtokolle()
                 '' Abbruch aller bisherige Änderungen und keine Bewegung
                 Protokolle.Lager_BuchungsProtokoll_Init()
 
@@ -274,7 +274,7 @@ Public Class DruckFunktionen
                     If Not UtilInt.NZ(dRw("Lagernummer")) And (Not UtilInt.NZ(dRw("ArtikelIdent"))) Then ' Mitverkaufartikel 
                         bRet = False
                         ' Bug in Vb Steht das dblMenge eigetlich in der abhängigen Tabelle
-                        Dim dblMenge As Double = UtilDouble.NZ(SqlConnector.DLookUp("Menge", "TmpRegieDrucktabelle",
+                        Dim dblMenge As Double = UtilDouble.NZ(RegieDaten.RegieAuftrag.SqlConnector.DLookUp("Menge", "TmpRegieDrucktabelle",
                                                                                     "ProgID='" & GetProgId() & "' AND VorgangNr='" & SqlText(Me.m_VorgangNummer) & "' AND LfdNr=" & UtilInt.NZ(dRw("LaufendeNummer"))))
                         ' Lager Buchen
                         If UtilString.NZ(dtTblAuftragKopfdaten.Rows(0)("Art")) <> 4 Then
@@ -290,7 +290,7 @@ Public Class DruckFunktionen
                         ' A line is flagged only when its booking succeeded. Failed lines stay at
                         ' LagerGebucht=0 and are tried again on the next run.
                         If bRet Then
-                            SqlConnector.RunSql("UPDATE KleinteilElemente SET Lagergebucht=1 WHERE KopfNummer='" & SqlText(UtilString.NZ(Me.m_VorgangNummer)) & "' " _
+                            RegieDaten.RegieAuftrag.SqlConnector.RunSql("UPDATE KleinteilElemente SET Lagergebucht=1 WHERE KopfNummer='" & SqlText(UtilString.NZ(Me.m_VorgangNummer)) & "' " _
                                                 & "AND LaufendeNummer=" & UtilInt.NZ(dRw("LaufendeNummer")))
                         End If
                     End If
@@ -314,7 +314,7 @@ Public Class DruckFunktionen
     ''' </summary>
     Private Sub SummenSchreiben()
         If UtilDouble.NumLeer(Me.m_GesamtNetto) Then Exit Sub
-        Dim sEx As String = SqlConnector.DLookUp("Nummer", "KT_Summen", "Nummer='" & SqlText(m_VorgangNummer) & "' AND ART=" & VorgangArt)
+        Dim sEx As String = RegieDaten.RegieAuftrag.SqlConnector.DLookUp("Nummer", "KT_Summen", "Nummer='" & SqlText(m_VorgangNummer) & "' AND ART=" & VorgangArt)
         If UtilString.IsStringLeer(sEx) Then
             Dim InSummen As New Quatero.Basis.Datenbank.SqlShortInsert("KT_Summen")
             InSummen.AddFeldWithValue("Nummer", Me.m_VorgangNummer)
@@ -412,18 +412,18 @@ Public Class PlausibilitätCheck
         If AdresseArt = 1 Then
             AdressePrüfen = AdressDatenPrüfen(clsDaten.clsRegieauftrag.AdresseArbeit)
             If Not AdressePrüfen AndAlso MitMeldung Then _
-                EvrovanMsgBox.Show("Bitte überprüfen Sie die Arbeitsstellen-Anschrift", EvrovanMsgBoxStyle.Information,
+                EvrovanMsgBox.Show("Bitte überprüfen Sie die Arbeitsstellen-Anschrift", EvrovanMsgBoxStyle.PictureInformation,
                                 "Adressdaten unvollständig")
         ElseIf AdresseArt = 2 Then
             AdressePrüfen = AdressDatenPrüfen(clsDaten.clsRegieauftrag.AdresseRechnung)
             If Not AdressePrüfen AndAlso MitMeldung Then _
-                EvrovanMsgBox.Show("Bitte überprüfen Sie die Rechnung-Anschrift", EvrovanMsgBoxStyle.Information,
+                EvrovanMsgBox.Show("Bitte überprüfen Sie die Rechnung-Anschrift", EvrovanMsgBoxStyle.PictureInformation,
                                 "Adressdaten unvollständig")
         ElseIf AdresseArt = 3 Then
             AdressePrüfen = AdressDatenPrüfen(clsDaten.clsRegieauftrag.AdresseArbeit) _
                             AndAlso AdressDatenPrüfen(clsDaten.clsRegieauftrag.AdresseRechnung)
             If Not AdressePrüfen AndAlso MitMeldung Then _
-                EvrovanMsgBox.Show("Bitte überprüfen Sie die Arbeitsstellen / Rechnungs Anschrift", EvrovanMsgBoxStyle.Information,
+                EvrovanMsgBox.Show("Bitte überprüfen Sie die Arbeitsstellen / Rechnungs Anschrift", EvrovanMsgBoxStyle.PictureInformation,
                                 "Adressdaten unvollständig")
         End If
 

@@ -63,7 +63,7 @@ Partial Class Abrechnung
         Me.tbxAusgegführteArbeiten.EvrovanDataBoundProzentBox = False
         Me.tbxAusgegführteArbeiten.EvrovanFormatEnabled = False
         Me.tbxAusgegführteArbeiten.EvrovanFormatString = "#,##0.00"
-        Me.tbxAusgegführteArbeiten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.tbxAusgegführteArbeiten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxAusgegführteArbeiten.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxAusgegführteArbeiten.EvrovanProzentAusgabeAktivieren = False
         Me.tbxAusgegführteArbeiten.EvrovanProzentText = "0,00000"
@@ -90,7 +90,7 @@ Partial Class Abrechnung
         Me.tbxMaterial.EvrovanDataBoundProzentBox = False
         Me.tbxMaterial.EvrovanFormatEnabled = True
         Me.tbxMaterial.EvrovanFormatString = "#,##0.00"
-        Me.tbxMaterial.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.tbxMaterial.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxMaterial.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxMaterial.EvrovanProzentAusgabeAktivieren = False
         Me.tbxMaterial.EvrovanProzentText = "0,00000"
@@ -140,7 +140,7 @@ Partial Class Abrechnung
         Me.tbxLohn.EvrovanDataBoundProzentBox = False
         Me.tbxLohn.EvrovanFormatEnabled = True
         Me.tbxLohn.EvrovanFormatString = "#,##0.00"
-        Me.tbxLohn.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.tbxLohn.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxLohn.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxLohn.EvrovanProzentAusgabeAktivieren = False
         Me.tbxLohn.EvrovanProzentText = "0,00000"
@@ -156,7 +156,7 @@ Partial Class Abrechnung
         Me.tbxNettoSumme.EvrovanDataBoundProzentBox = False
         Me.tbxNettoSumme.EvrovanFormatEnabled = True
         Me.tbxNettoSumme.EvrovanFormatString = "#,##0.00"
-        Me.tbxNettoSumme.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.tbxNettoSumme.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxNettoSumme.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxNettoSumme.EvrovanProzentAusgabeAktivieren = False
         Me.tbxNettoSumme.EvrovanProzentText = "0,00000"
@@ -196,7 +196,7 @@ Partial Class Abrechnung
         Me.tbxMwst.EvrovanDataBoundProzentBox = False
         Me.tbxMwst.EvrovanFormatEnabled = True
         Me.tbxMwst.EvrovanFormatString = "#,##0.00"
-        Me.tbxMwst.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.tbxMwst.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxMwst.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxMwst.EvrovanProzentAusgabeAktivieren = False
         Me.tbxMwst.EvrovanProzentText = "0,00000"
@@ -224,7 +224,7 @@ Partial Class Abrechnung
         Me.tbxRgBetrag.EvrovanDataBoundProzentBox = False
         Me.tbxRgBetrag.EvrovanFormatEnabled = True
         Me.tbxRgBetrag.EvrovanFormatString = "#,##0.00"
-        Me.tbxRgBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.tbxRgBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxRgBetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxRgBetrag.EvrovanProzentAusgabeAktivieren = False
         Me.tbxRgBetrag.EvrovanProzentText = "0,00000"
@@ -251,7 +251,7 @@ Partial Class Abrechnung
         Me.btnABA_Drucken.Location = New System.Drawing.Point(527, 471)
         Me.btnABA_Drucken.Name = "btnABA_Drucken"
         Me.btnABA_Drucken.Size = New System.Drawing.Size(122, 46)
-        Me.btnABA_Drucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Groß
+        Me.btnABA_Drucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnABA_Drucken.EvrovanClickOnEnter = False
         Me.btnABA_Drucken.EvrovanImageKey = ""
         Me.btnABA_Drucken.TabIndex = 26
@@ -263,7 +263,7 @@ Partial Class Abrechnung
         Me.btnRechnungDruck.Location = New System.Drawing.Point(655, 471)
         Me.btnRechnungDruck.Name = "btnRechnungDruck"
         Me.btnRechnungDruck.Size = New System.Drawing.Size(122, 46)
-        Me.btnRechnungDruck.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Groß
+        Me.btnRechnungDruck.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnRechnungDruck.EvrovanClickOnEnter = False
         Me.btnRechnungDruck.EvrovanImageKey = ""
         Me.btnRechnungDruck.TabIndex = 27
@@ -275,7 +275,7 @@ Partial Class Abrechnung
         Me.btnZurVerrechnungFrei.Location = New System.Drawing.Point(29, 471)
         Me.btnZurVerrechnungFrei.Name = "btnZurVerrechnungFrei"
         Me.btnZurVerrechnungFrei.Size = New System.Drawing.Size(122, 46)
-        Me.btnZurVerrechnungFrei.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Groß
+        Me.btnZurVerrechnungFrei.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnZurVerrechnungFrei.EvrovanClickOnEnter = False
         Me.btnZurVerrechnungFrei.EvrovanImageKey = ""
         Me.btnZurVerrechnungFrei.TabIndex = 28
@@ -287,7 +287,7 @@ Partial Class Abrechnung
         Me.EvrovanButton4.Location = New System.Drawing.Point(181, 471)
         Me.EvrovanButton4.Name = "EvrovanButton4"
         Me.EvrovanButton4.Size = New System.Drawing.Size(122, 46)
-        Me.EvrovanButton4.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Groß
+        Me.EvrovanButton4.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.EvrovanButton4.EvrovanClickOnEnter = False
         Me.EvrovanButton4.EvrovanImageKey = ""
         Me.EvrovanButton4.TabIndex = 29
@@ -346,7 +346,7 @@ Partial Class Abrechnung
         Me.tbxStunden.EvrovanDataBoundProzentBox = False
         Me.tbxStunden.EvrovanFormatEnabled = True
         Me.tbxStunden.EvrovanFormatString = "#,##0.00"
-        Me.tbxStunden.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.tbxStunden.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxStunden.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxStunden.EvrovanProzentAusgabeAktivieren = False
         Me.tbxStunden.EvrovanProzentText = "0,00000"
@@ -362,7 +362,7 @@ Partial Class Abrechnung
         Me.tbxZuAbschläge.EvrovanDataBoundProzentBox = False
         Me.tbxZuAbschläge.EvrovanFormatEnabled = True
         Me.tbxZuAbschläge.EvrovanFormatString = "#,##0.00"
-        Me.tbxZuAbschläge.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.tbxZuAbschläge.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxZuAbschläge.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxZuAbschläge.EvrovanProzentAusgabeAktivieren = False
         Me.tbxZuAbschläge.EvrovanProzentText = "0,00000"

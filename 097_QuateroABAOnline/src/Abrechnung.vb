@@ -31,7 +31,7 @@ Public Class Abrechnung
             picUnterschrift_MouseMove(sender, e)
         ElseIf e.Button = Windows.Forms.MouseButtons.Right Then
             ' A right click never draws; the signature is written only when the answer is Ja.
-            If EvrovanMsgBox.Show("Unterschrift speichern", EvrovanMsgBoxStyle.AbbrechenWiederholenIgnorieren, "Unterschrift speichern", "nicht speichern", "Unterschrift zu Auftrag") = EvrovanMsgBoxResult.Ja Then
+            If EvrovanMsgBox.Show("Unterschrift speichern", EvrovanMsgBoxStyle.ButtonYesNoCustum, "Unterschrift speichern", "nicht speichern", "Unterschrift zu Auftrag") = EvrovanMsgBoxResult.EvrovanYes Then
                 picUnterschrift.Image.Save("C:\Unterschrift_text.jpg", Imaging.ImageFormat.Jpeg)
             End If
         End If
@@ -127,7 +127,7 @@ Public Class Abrechnung
         Dim clsBerechnungen As New Berechnungen(m_VorgangNummer, m_LfdNr_Termin)
         Dim dMonteurStunden As Double = 0.0
         Dim dEigenkostenProStunde As Double = 0.0
-        If EvrovanMsgBox.Show("Neue Berechnung", EvrovanMsgBoxStyle.JaNein, "Arbeitszeit neu berechnen", "nicht neu berechnen", "Stunden manuell festlegen") = EvrovanMsgBoxResult.Ja Then
+        If EvrovanMsgBox.Show("Neue Berechnung", EvrovanMsgBoxStyle.ButtonYesNo, "Arbeitszeit neu berechnen", "nicht neu berechnen", "Stunden manuell festlegen") = EvrovanMsgBoxResult.EvrovanYes Then
             Dim clsMonteur As New RegieDaten.Monteure(m_MonteurNummer)
             clsMonteur.MonteurLohnkostenErmitteln()
             dMonteurStunden = clsMonteur.VerrechnungsStatzProStunde
@@ -140,7 +140,7 @@ Public Class Abrechnung
     Private Sub tbxAusgegführteArbeiten_TextDurchEingabeGeaendert(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbxAusgegführteArbeiten.TextDurchEingabeGeaendert
 
         ' Every input change asks again. Ja writes the text straight to the order.
-        If EvrovanMsgBox.Show("Auftragsdaten wurden geändert", EvrovanMsgBoxStyle.JaNein, "geänderte Daten speichern", "nicht speichern", "Änderungen") = EvrovanMsgBoxResult.Ja Then
+        If EvrovanMsgBox.Show("Auftragsdaten wurden geändert", EvrovanMsgBoxStyle.ButtonYesNo, "geänderte Daten speichern", "nicht speichern", "Änderungen") = EvrovanMsgBoxResult.EvrovanYes Then
             m_clsDaten.clsRegieauftrag.Auftrag.DurchgeführteArbeiten = tbxAusgegführteArbeiten.Text
             m_clsDaten.clsRegieauftrag.Auftrag.DatenSchreiben()
         End If
@@ -148,7 +148,7 @@ Public Class Abrechnung
 
     Private Sub btnZurVerrechnungFrei_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZurVerrechnungFrei.Click
 
-        If EvrovanMsgBox.Show("Möchten Sie den ausgewählten Vorgang als fertiggestellt markieren. Nach der Freigabe ist keine weitere Bearbeitung mehr möglich", EvrovanMsgBoxStyle.JaNein, "Als fertiggestellt markieren", "Weiter bearbeiten", "Auftrag abschließen") = EvrovanMsgBoxResult.Ja Then
+        If EvrovanMsgBox.Show("Möchten Sie den ausgewählten Vorgang als fertiggestellt markieren. Nach der Freigabe ist keine weitere Bearbeitung mehr möglich", EvrovanMsgBoxStyle.ButtonYesNo, "Als fertiggestellt markieren", "Weiter bearbeiten", "Auftrag abschließen") = EvrovanMsgBoxResult.EvrovanYes Then
             m_clsDaten.clsRegieauftrag.Auftrag.VomMonteurFreigegeben = True
             m_clsDaten.clsRegieauftrag.Auftrag.DatenSchreiben()
         End If
@@ -177,7 +177,7 @@ Public Class Abrechnung
 
         clsBerechnung.LohnPositionEinfügen(CType(tbxStunden.Text, Double), dStundenLohn, "", 0)
 
-        Dim clsRegieauftrag As New RegieAuftrag(m_VorgangNummer)
+        Dim clsRegieauftrag As New RegieDaten.RegieAuftrag(m_VorgangNummer)
         clsRegieauftrag.KopfLesen()
         clsRegieauftrag.VorgangArtSetzen(RegieDaten.RegieAuftrag.RegieArten.Rechnung, True)
 
@@ -188,7 +188,7 @@ Public Class Abrechnung
         ' conversion; any other value leaves the button without effect.
         Dim iArtKennzeichen As Integer = RegieDaten.RegieAuftrag.SqlConnector.DLookUp("Art", "KleinteilKopf", "Nummer='" & Replace(m_VorgangNummer, "'", "''") & "'")
         If iArtKennzeichen = 5 Then
-            If EvrovanMsgBox.Show("Möchten Sie den Arbeitsauftrag jetzt in eine Rechnung wandeln", EvrovanMsgBoxStyle.JaNein, "In Rechnung wandeln", "Abbrechen", "Rechnung drucken") = EvrovanMsgBoxResult.Ja Then
+            If EvrovanMsgBox.Show("Möchten Sie den Arbeitsauftrag jetzt in eine Rechnung wandeln", EvrovanMsgBoxStyle.ButtonYesNo, "In Rechnung wandeln", "Abbrechen", "Rechnung drucken") = EvrovanMsgBoxResult.EvrovanYes Then
                 ABAInRgWandeln()
                 Dim drucken As New Drucken(m_VorgangNummer, True)
                 drucken.KleinteileDrucken()

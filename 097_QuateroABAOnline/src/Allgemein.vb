@@ -32,7 +32,7 @@ Public Class Allgemein
     ''' </summary>
     Public Function MonteurLesen() As Boolean
 
-        If Standort = AuftragsTyp.NotebookAbgleich Then
+        If Standort = AuftragsTyp.Notebook Then
             MonteurLesen = True
             Dim BenutzerID As Long = UtilInt.NZ(ZugriffRecht.GetCurrentUserID(), 0)
             MonteurName = ""
@@ -40,20 +40,20 @@ Public Class Allgemein
                 If BenutzerID = 0 Then
                     ' Debug builds only: with no logged-in user, the highest RessourceID is used
                     ' instead.
-                    BenutzerID = UtilInt.NZ(SqlConnector.DMax("RessourceID", "pm_Ressourcen", ""), 0)
+                    BenutzerID = UtilInt.NZ(RegieDaten.RegieAuftrag.SqlConnector.DMax("RessourceID", "pm_Ressourcen", ""), 0)
                 End If
             End If
             If BenutzerID <> 0 Then
-                MonteurNummer = UtilInt.NZ(SqlConnector.DLookUp("AngestelltenNr", "pm_Ressourcen", "RessourceID=" & Val(BenutzerID)), 0)
+                MonteurNummer = UtilInt.NZ(RegieDaten.RegieAuftrag.SqlConnector.DLookUp("AngestelltenNr", "pm_Ressourcen", "RessourceID=" & Val(BenutzerID)), 0)
                 If MonteurNummer <> 0 Then
                     ' The name stays empty if no address in group 4 has this number.
-                    MonteurName = UtilString.NZ(SqlConnector.DLookUp("Name1", "Adressen", "Nummer=" & MonteurNummer & " AND Gruppe=" & 4))
+                    MonteurName = UtilString.NZ(RegieDaten.RegieAuftrag.SqlConnector.DLookUp("Name1", "Adressen", "Nummer=" & MonteurNummer & " AND Gruppe=" & 4))
                 Else
-                    EvrovanMsgBox.Show("Dem angemeldeten Benutzer wurde keine Adresse zugeordnet. Diese Zuordnung nehmen Sie in der Benutzerverwaltung vor.", EvrovanMsgBoxStyle.Exclamation)
+                    EvrovanMsgBox.Show("Dem angemeldeten Benutzer wurde keine Adresse zugeordnet. Diese Zuordnung nehmen Sie in der Benutzerverwaltung vor.", EvrovanMsgBoxStyle.PictureExclamation)
                     MonteurLesen = False
                 End If
             Else
-                EvrovanMsgBox.Show("Benutzer konnte nicht gefunden werden", EvrovanMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("Benutzer konnte nicht gefunden werden", EvrovanMsgBoxStyle.ButtonOKOnly)
                 MonteurLesen = False
             End If
         Else
@@ -69,11 +69,11 @@ Public Class Allgemein
 
         If tmpAuftragsDaten.VorgangExportieren(Vorgang) Then
             EvrovanMsgBox.Show("Der Auftrag wurde erfolgreich exportiert",
-                            EvrovanMsgBoxStyle.Information)
+                            EvrovanMsgBoxStyle.PictureInformation)
             Return True
         Else
             EvrovanMsgBox.Show("Der Auftrag konnte nicht exportiert werden.",
-                            EvrovanMsgBoxStyle.Exclamation)
+                            EvrovanMsgBoxStyle.PictureExclamation)
             Return False
         End If
 
@@ -101,12 +101,12 @@ Public Class Allgemein
         ' Single quotes are doubled to keep the SQL literal intact, e.g. A'B becomes A''B.
         TmpSQL = "Vorgang='" & Replace(Vorgang, "'", "''") & "' AND ProgID='" & Quatero.RegieDaten.AllgemeineFunktionen.GetProgId() & "'"
 
-        If Standort = AuftragsTyp.NotebookAbgleich Then
+        If Standort = AuftragsTyp.Notebook Then
             ' On a notebook only the rows of this device's number are selected.
             TmpSQL = TmpSQL & " AND GeräteNummer=" & VorgabenVerwalten.globalVorgaben.ABA_GeräteNummer
         End If
 
-        RegieDaten.AllgemeineFunktionen.LogSchreiben(TmpSQL, ProgLog.Wichtigkeit.Normal)
+        RegieDaten.AllgemeineFunktionen.LogSchreiben(TmpSQL, ProgLog.Wichtigkeit.unkritisch)
 
         tmpLDT = AllgemeineFunktionen.FormularFunktionen.GetRegieWarenkorbLokalSqlResult(TmpSQL, True, EvrovanCloud)
 
@@ -121,11 +121,11 @@ Public Class Allgemein
         ' with the selected orders.
         If tmpAuftragsDaten.SendeSelektierteAufträge(tmpLDT.DataTable) Then
             EvrovanMsgBox.Show("Der Auftrag wurde erfolgreich verarbeitet",
-                            EvrovanMsgBoxStyle.Information)
+                            EvrovanMsgBoxStyle.PictureInformation)
             Return True
         Else
             EvrovanMsgBox.Show("Der Auftrag konnte nicht verarbeitet werden. Bitte prüfen Sie, ob dem ausgewählten Monteur ein mobiles Gerät zugeordnet wurde",
-                            EvrovanMsgBoxStyle.Exclamation)
+                            EvrovanMsgBoxStyle.PictureExclamation)
             Return False
         End If
 

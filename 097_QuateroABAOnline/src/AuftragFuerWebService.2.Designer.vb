@@ -28,7 +28,7 @@ Partial Class AuftragFuerWebService
         Dim EvrovanDataGridViewDefaultColumn19 As Quatero.Controls.EvrovanDataGridViewDefaultColumn = New Quatero.Controls.EvrovanDataGridViewDefaultColumn()
         Me.btnArbeitenDazu.Name = "btnArbeitenDazu"
         Me.btnArbeitenDazu.Size = New System.Drawing.Size(26, 24)
-        Me.btnArbeitenDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnArbeitenDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnArbeitenDazu.EvrovanClickOnEnter = False
         Me.btnArbeitenDazu.EvrovanImageKey = ""
         Me.btnArbeitenDazu.TabIndex = 1
@@ -44,7 +44,7 @@ Partial Class AuftragFuerWebService
         Me.btnSpeichern.Location = New System.Drawing.Point(81, 68)
         Me.btnSpeichern.Name = "btnSpeichern"
         Me.btnSpeichern.Size = New System.Drawing.Size(122, 24)
-        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnSpeichern.EvrovanClickOnEnter = False
         Me.btnSpeichern.EvrovanImageKey = "Plus"
         Me.btnSpeichern.TabIndex = 53
@@ -67,7 +67,7 @@ Partial Class AuftragFuerWebService
         Me.tbxBestellNr.EvrovanDataBoundProzentBox = False
         Me.tbxBestellNr.EvrovanFormatEnabled = False
         Me.tbxBestellNr.EvrovanFormatString = "#,##0.00"
-        Me.tbxBestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TextWert
+        Me.tbxBestellNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxBestellNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxBestellNr.EvrovanOnFocusTextSelected = False
         Me.tbxBestellNr.EvrovanProzentAusgabeAktivieren = False
@@ -90,7 +90,7 @@ Partial Class AuftragFuerWebService
         Me.tbxText1.EvrovanDataBoundProzentBox = False
         Me.tbxText1.EvrovanFormatEnabled = False
         Me.tbxText1.EvrovanFormatString = "#,##0.00"
-        Me.tbxText1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TextWert
+        Me.tbxText1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxText1.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxText1.EvrovanOnFocusTextSelected = False
         Me.tbxText1.EvrovanProzentAusgabeAktivieren = False
@@ -120,7 +120,7 @@ Partial Class AuftragFuerWebService
         Me.btnFelderLeer.Location = New System.Drawing.Point(17, 168)
         Me.btnFelderLeer.Name = "btnFelderLeer"
         Me.btnFelderLeer.Size = New System.Drawing.Size(186, 28)
-        Me.btnFelderLeer.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnFelderLeer.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnFelderLeer.EvrovanClickOnEnter = False
         Me.btnFelderLeer.EvrovanImageKey = ""
         Me.btnFelderLeer.TabIndex = 58
@@ -141,7 +141,7 @@ Partial Class AuftragFuerWebService
         Me.tbxVorgang.EvrovanDataBoundProzentBox = False
         Me.tbxVorgang.EvrovanFormatEnabled = False
         Me.tbxVorgang.EvrovanFormatString = "#,##0.00"
-        Me.tbxVorgang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Nr
+        Me.tbxVorgang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxVorgang.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxVorgang.EvrovanOnFocusTextSelected = False
         Me.tbxVorgang.EvrovanProzentAusgabeAktivieren = False
@@ -159,7 +159,7 @@ Partial Class AuftragFuerWebService
         Me.btnAdresseSuchen_B.Location = New System.Drawing.Point(327, 11)
         Me.btnAdresseSuchen_B.Name = "btnAdresseSuchen_B"
         Me.btnAdresseSuchen_B.Size = New System.Drawing.Size(26, 24)
-        Me.btnAdresseSuchen_B.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnAdresseSuchen_B.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAdresseSuchen_B.EvrovanClickOnEnter = False
         Me.btnAdresseSuchen_B.EvrovanImageKey = "Suchen"
         Me.btnAdresseSuchen_B.TabIndex = 47
@@ -173,7 +173,7 @@ Partial Class AuftragFuerWebService
         Me.btnAdresseSuchen_R.Location = New System.Drawing.Point(334, 13)
         Me.btnAdresseSuchen_R.Name = "btnAdresseSuchen_R"
         Me.btnAdresseSuchen_R.Size = New System.Drawing.Size(26, 24)
-        Me.btnAdresseSuchen_R.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnAdresseSuchen_R.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAdresseSuchen_R.EvrovanClickOnEnter = False
         Me.btnAdresseSuchen_R.EvrovanImageKey = "Suchen"
         Me.btnAdresseSuchen_R.TabIndex = 48
@@ -186,7 +186,7 @@ Partial Class AuftragFuerWebService
         Me.btnArbeitenDazu2.Location = New System.Drawing.Point(514, 19)
         Me.btnArbeitenDazu2.Name = "btnArbeitenDazu2"
         Me.btnArbeitenDazu2.Size = New System.Drawing.Size(26, 24)
-        Me.btnArbeitenDazu2.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnArbeitenDazu2.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnArbeitenDazu2.EvrovanClickOnEnter = False
         Me.btnArbeitenDazu2.EvrovanImageKey = ""
         Me.btnArbeitenDazu2.TabIndex = 29
@@ -202,7 +202,7 @@ Partial Class AuftragFuerWebService
         Me.btnArtikelSuchen.Location = New System.Drawing.Point(16, 68)
         Me.btnArtikelSuchen.Name = "btnArtikelSuchen"
         Me.btnArtikelSuchen.Size = New System.Drawing.Size(26, 24)
-        Me.btnArtikelSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnArtikelSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnArtikelSuchen.EvrovanClickOnEnter = False
         Me.btnArtikelSuchen.EvrovanImageKey = "Suchen"
         Me.btnArtikelSuchen.TabIndex = 7
@@ -224,7 +224,7 @@ Partial Class AuftragFuerWebService
         Me.tbxSuchBegriff.EvrovanDataBoundProzentBox = False
         Me.tbxSuchBegriff.EvrovanFormatEnabled = False
         Me.tbxSuchBegriff.EvrovanFormatString = "#,##0.00"
-        Me.tbxSuchBegriff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TextWert
+        Me.tbxSuchBegriff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxSuchBegriff.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxSuchBegriff.EvrovanOnFocusTextSelected = False
         Me.tbxSuchBegriff.EvrovanProzentAusgabeAktivieren = False
@@ -262,7 +262,7 @@ Partial Class AuftragFuerWebService
         Me.btnUGLDateiAuswählen.Location = New System.Drawing.Point(16, 96)
         Me.btnUGLDateiAuswählen.Name = "btnUGLDateiAuswählen"
         Me.btnUGLDateiAuswählen.Size = New System.Drawing.Size(186, 24)
-        Me.btnUGLDateiAuswählen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnUGLDateiAuswählen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnUGLDateiAuswählen.EvrovanClickOnEnter = False
         Me.btnUGLDateiAuswählen.EvrovanImageKey = ""
         Me.btnUGLDateiAuswählen.TabIndex = 66
@@ -278,7 +278,7 @@ Partial Class AuftragFuerWebService
         Me.btnAusstattungPlus.Location = New System.Drawing.Point(6, 447)
         Me.btnAusstattungPlus.Name = "btnAusstattungPlus"
         Me.btnAusstattungPlus.Size = New System.Drawing.Size(26, 24)
-        Me.btnAusstattungPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnAusstattungPlus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAusstattungPlus.EvrovanClickOnEnter = False
         Me.btnAusstattungPlus.EvrovanImageKey = "Plus"
         Me.btnAusstattungPlus.TabIndex = 28
@@ -293,7 +293,7 @@ Partial Class AuftragFuerWebService
         Me.btnAusstattungMinus.Location = New System.Drawing.Point(38, 447)
         Me.btnAusstattungMinus.Name = "btnAusstattungMinus"
         Me.btnAusstattungMinus.Size = New System.Drawing.Size(26, 24)
-        Me.btnAusstattungMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnAusstattungMinus.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAusstattungMinus.EvrovanClickOnEnter = False
         Me.btnAusstattungMinus.EvrovanImageKey = "Minus"
         Me.btnAusstattungMinus.TabIndex = 29
@@ -308,7 +308,7 @@ Partial Class AuftragFuerWebService
         Me.btnMesswerteDazu.Location = New System.Drawing.Point(3, 448)
         Me.btnMesswerteDazu.Name = "btnMesswerteDazu"
         Me.btnMesswerteDazu.Size = New System.Drawing.Size(26, 24)
-        Me.btnMesswerteDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnMesswerteDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnMesswerteDazu.EvrovanClickOnEnter = False
         Me.btnMesswerteDazu.EvrovanImageKey = "Plus"
         Me.btnMesswerteDazu.TabIndex = 29
@@ -323,7 +323,7 @@ Partial Class AuftragFuerWebService
         Me.btnRückgängigAusstattung.Location = New System.Drawing.Point(93, 448)
         Me.btnRückgängigAusstattung.Name = "btnRückgängigAusstattung"
         Me.btnRückgängigAusstattung.Size = New System.Drawing.Size(26, 24)
-        Me.btnRückgängigAusstattung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnRückgängigAusstattung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnRückgängigAusstattung.EvrovanClickOnEnter = False
         Me.btnRückgängigAusstattung.EvrovanImageKey = "PfeilBogen"
         Me.btnRückgängigAusstattung.TabIndex = 30
@@ -338,7 +338,7 @@ Partial Class AuftragFuerWebService
         Me.btnRückgängigMesswerte.Location = New System.Drawing.Point(64, 447)
         Me.btnRückgängigMesswerte.Name = "btnRückgängigMesswerte"
         Me.btnRückgängigMesswerte.Size = New System.Drawing.Size(26, 24)
-        Me.btnRückgängigMesswerte.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnRückgängigMesswerte.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnRückgängigMesswerte.EvrovanClickOnEnter = False
         Me.btnRückgängigMesswerte.EvrovanImageKey = "PfeilBogen"
         Me.btnRückgängigMesswerte.TabIndex = 31
@@ -358,7 +358,7 @@ Partial Class AuftragFuerWebService
         Me.tbxText3.EvrovanDataBoundProzentBox = False
         Me.tbxText3.EvrovanFormatEnabled = False
         Me.tbxText3.EvrovanFormatString = "#,##0.00"
-        Me.tbxText3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TextWert
+        Me.tbxText3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxText3.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxText3.EvrovanOnFocusTextSelected = False
         Me.tbxText3.EvrovanProzentAusgabeAktivieren = False
@@ -590,7 +590,7 @@ Partial Class AuftragFuerWebService
         Me.EvrovanButton1.Location = New System.Drawing.Point(15, 286)
         Me.EvrovanButton1.Name = "EvrovanButton1"
         Me.EvrovanButton1.Size = New System.Drawing.Size(26, 24)
-        Me.EvrovanButton1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.EvrovanButton1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.EvrovanButton1.EvrovanClickOnEnter = False
         Me.EvrovanButton1.EvrovanImageKey = "Plus"
         Me.EvrovanButton1.TabIndex = 45
@@ -624,7 +624,7 @@ Partial Class AuftragFuerWebService
         Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = "ABA_AuftragFuerWeb_Splitter"
-        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.RegistryOSUser
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.EvrovanSplitContainer1.EvrovanSplitterLineEnabled = True
         Me.EvrovanSplitContainer1.TabIndex = 15
         '
@@ -635,7 +635,7 @@ Partial Class AuftragFuerWebService
         Me.btnSucheLöschen.Location = New System.Drawing.Point(199, 10)
         Me.btnSucheLöschen.Name = "btnSucheLöschen"
         Me.btnSucheLöschen.Size = New System.Drawing.Size(26, 24)
-        Me.btnSucheLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnSucheLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSucheLöschen.EvrovanClickOnEnter = False
         Me.btnSucheLöschen.EvrovanImageKey = "Loeschen"
         Me.btnSucheLöschen.TabIndex = 74
@@ -704,7 +704,7 @@ Partial Class AuftragFuerWebService
         Me.btnAuftragDazu.Location = New System.Drawing.Point(3, 509)
         Me.btnAuftragDazu.Name = "btnAuftragDazu"
         Me.btnAuftragDazu.Size = New System.Drawing.Size(26, 24)
-        Me.btnAuftragDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnAuftragDazu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAuftragDazu.EvrovanClickOnEnter = False
         Me.btnAuftragDazu.EvrovanImageKey = "Plus"
         Me.btnAuftragDazu.TabIndex = 25
@@ -804,7 +804,7 @@ Partial Class AuftragFuerWebService
         Me.grdAufträge.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn19)
         Me.grdAufträge.EvrovanDGVEditColumns = Nothing
         Me.grdAufträge.EvrovanDGVRegistryKey = "WebService_Aufträge_grdAufträge"
-        Me.grdAufträge.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Keine
+        Me.grdAufträge.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdAufträge.TabIndex = 1
         '
         'tbxAdressInfoZeile
@@ -820,7 +820,7 @@ Partial Class AuftragFuerWebService
         Me.tbxAdressInfoZeile.EvrovanDataBoundProzentBox = False
         Me.tbxAdressInfoZeile.EvrovanFormatEnabled = False
         Me.tbxAdressInfoZeile.EvrovanFormatString = "#,##0.00"
-        Me.tbxAdressInfoZeile.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TextWert
+        Me.tbxAdressInfoZeile.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxAdressInfoZeile.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxAdressInfoZeile.EvrovanOnFocusTextSelected = False
         Me.tbxAdressInfoZeile.EvrovanProzentAusgabeAktivieren = False

@@ -126,12 +126,12 @@ Partial Public Class AuftragFuerWebService
     ''' is not yet in the database can be created, or it can be declined. Declining likewise makes
     ''' it manual, with "manuell" and ident 0.
     ''' </summary>
-    Private Sub btnArtikelzuAuftrag_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnArtikelzuAuftrag_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnArtikelzuAuftrag.Click
 
         Dim manuell_generated As Boolean = False
 
         If UtilString.IsStringLeer(tbxBestellNr.Text) Then
-            EvrovanMsgBox.Show("Es wurde keine Bestellnummer angegeben. Artikel wird lokal nicht gespeichert", EvrovanMsgBoxStyle.OkOnly, "OK", "", "ABAWEB_Artikellokal", "speichern", "Manueller Artikel")
+            EvrovanMsgBox.Show("Es wurde keine Bestellnummer angegeben. Artikel wird lokal nicht gespeichert", EvrovanMsgBoxStyle.ButtonOKOnly, "OK", "", "ABAWEB_Artikellokal", "speichern", "Manueller Artikel")
             manuell_generated = True
             tbxBestellNr.Text = "Note_generated"
             m_ArtikelIdent = 0
@@ -144,8 +144,8 @@ Partial Public Class AuftragFuerWebService
         If manuell_generated = False Then
             m_ArtikelAnlegen = ArtikelNeuAnlage(HKZ.Text, tbxBestellNr.Text)
             If m_ArtikelAnlegen = True Then
-                Dim msgboxresult As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Dieser Artikel ist noch nicht in der Datenbank gespeichert", EvrovanMsgBoxStyle.YesNo, "Artikel anlegen", "nicht anlegen", "Artikeldaten speichern")
-                If msgboxresult = EvrovanMsgBoxResult.Yes Then
+                Dim msgboxresult As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Dieser Artikel ist noch nicht in der Datenbank gespeichert", EvrovanMsgBoxStyle.ButtonYesNo, "Artikel anlegen", "nicht anlegen", "Artikeldaten speichern")
+                If msgboxresult = EvrovanMsgBoxResult.EvrovanYes Then
                     ArtikelAnlegen()
                 Else
                     manuell_generated = True
@@ -160,7 +160,7 @@ Partial Public Class AuftragFuerWebService
         ' This check runs after the article has been created or saved. Leaving here keeps that
         ' article data but adds no position.
         If UtilDouble.NumLeer(tbxMenge.Text) Then
-            EvrovanMsgBox.Show("Bitte geben Sie die Menge an", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Bitte geben Sie die Menge an", EvrovanMsgBoxStyle.ButtonOKOnly)
             tbxMenge.Focus()
             Exit Sub
         End If
@@ -200,7 +200,7 @@ Partial Public Class AuftragFuerWebService
             artikel_daten.Vk2 = UtilDouble.NZ(row("Brutto"))
             artikel_daten.ArtikelIdent = UtilInt.NZ(row("Nummer"))
             ' In ABA_Werkstatt, a non-empty RevNummer replaces Nummer as the article ident.
-            If Me.m_Standort = NotebookAbgleich.AuftragsTyp.ABA_Werkstatt And UtilInt.NumLeer(row("RevNummer")) = False Then
+            If Me.m_Standort = NotebookAbgleich.AuftragsTyp.Werkstatt And UtilInt.NumLeer(row("RevNummer")) = False Then
                 artikel_daten.ArtikelIdent = UtilInt.NZ(row("RevNummer"))
             End If
             ArtikelInRegieSpeichern(artikel_daten)
@@ -229,14 +229,14 @@ Partial Public Class AuftragFuerWebService
         artikel_daten.Vk2 = UtilDouble.NZ(tbxVk.Text)
         artikel_daten.ID = UtilInt.NZ(tbxID.Text)
         ' Uses the same Werkstatt rule: a non-empty RevNummer overrides m_ArtikelIdent.
-        If Me.m_Standort = NotebookAbgleich.AuftragsTyp.ABA_Werkstatt And UtilInt.NumLeer(tbxRevNummer.Text) = False Then
+        If Me.m_Standort = NotebookAbgleich.AuftragsTyp.Werkstatt And UtilInt.NumLeer(tbxRevNummer.Text) = False Then
             artikel_daten.ArtikelIdent = UtilInt.NZ(tbxRevNummer.Text)
         End If
 
         ArtikelInRegieSpeichern(artikel_daten)
     End Sub
 
-    Private Sub tbxMenge_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub tbxMenge_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tbxMenge.KeyDown
 
         ' Both Enter and Tab move focus to the add button, so quantity entry leads straight to
         ' adding the line.
@@ -296,7 +296,7 @@ Partial Public Class AuftragFuerWebService
         ' The history text is filled only when it is empty, not while the form is loading, and
         ' only for ABA_Online. An existing text is never overwritten.
         If UtilString.IsStringLeer(tbxHistorie.Text) And m_BeimLaden = False Then
-            If m_Standort = NotebookAbgleich.AuftragsTyp.ABA_Online Then
+            If m_Standort = NotebookAbgleich.AuftragsTyp.Cloud Then
                 tbxHistorie.Text = UtilString.NZ(RegieDaten.AllgemeineFunktionen.MakeABAHistorieText(m_Vorgang, m_AusstattungsNummer, adr.Nummer, adr.Gruppe))
             End If
         End If
@@ -313,17 +313,17 @@ Partial Public Class AuftragFuerWebService
 
         ' The device number stays 1 unless a Werkstatt technician is read successfully.
         m_GeräteNummer = 1
-        If m_Standort = NotebookAbgleich.AuftragsTyp.ABA_Werkstatt = True Then
+        If m_Standort = NotebookAbgleich.AuftragsTyp.Werkstatt = True Then
             If clsAllgemein.MonteurLesen() = True Then
                 m_Monteur = clsAllgemein.MonteurName
                 m_MonteurNummer = clsAllgemein.MonteurNummer
                 m_GeräteNummer = VorgabenVerwalten.globalVorgaben.ABA_GeräteNummer
                 Me.Text = "Aktueller Monteur: " & m_MonteurNummer & ", " & m_Monteur & " auf Notebook: " & m_GeräteNummer
             Else
-                If EvrovanMsgBox.Show("Es wird versucht, die Benutzerverwaltung zu starten. Sollten Sie nicht über die erforderlichen Zugriffsrechte verfügen, wenden Sie sich bitte an ihren Administrator", EvrovanMsgBoxStyle.YesNo, "Benutzerverwaltung", "später zuordnen", "Kein Personal zugewiesen") = EvrovanMsgBoxResult.Yes Then
-                    VorgabeApp.OpenVorgabewerte("Allgemein", "Benutzer", True, Nothing, VorgabeBaumConfigFile.Standard)
+                If EvrovanMsgBox.Show("Es wird versucht, die Benutzerverwaltung zu starten. Sollten Sie nicht über die erforderlichen Zugriffsrechte verfügen, wenden Sie sich bitte an ihren Administrator", EvrovanMsgBoxStyle.ButtonYesNo, "Benutzerverwaltung", "später zuordnen", "Kein Personal zugewiesen") = EvrovanMsgBoxResult.EvrovanYes Then
+                    VorgabeApp.OpenVorgabewerte("Allgemein", "Benutzer", True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
                     VorgabenVerwalten.globalVorgabenNachlesen()
-                    EvrovanMsgBox.Show("Bitte starten Sie das Programm neu", EvrovanMsgBoxStyle.OkOnly)
+                    EvrovanMsgBox.Show("Bitte starten Sie das Programm neu", EvrovanMsgBoxStyle.ButtonOKOnly)
                     MonteurLesen = False
                 End If
             End If

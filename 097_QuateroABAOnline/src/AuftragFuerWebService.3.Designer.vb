@@ -200,7 +200,7 @@ Partial Class AuftragFuerWebService
         Me.btnBaustelleGleichRgAdr.Location = New System.Drawing.Point(370, 108)
         Me.btnBaustelleGleichRgAdr.Name = "btnBaustelleGleichRgAdr"
         Me.btnBaustelleGleichRgAdr.Size = New System.Drawing.Size(33, 24)
-        Me.btnBaustelleGleichRgAdr.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnBaustelleGleichRgAdr.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnBaustelleGleichRgAdr.EvrovanClickOnEnter = False
         Me.btnBaustelleGleichRgAdr.EvrovanImageKey = Nothing
         Me.btnBaustelleGleichRgAdr.TabIndex = 0
@@ -452,7 +452,7 @@ Partial Class AuftragFuerWebService
         Me.tbxErteiltDurch.EvrovanDataBoundProzentBox = False
         Me.tbxErteiltDurch.EvrovanFormatEnabled = False
         Me.tbxErteiltDurch.EvrovanFormatString = "#,##0.00"
-        Me.tbxErteiltDurch.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standart
+        Me.tbxErteiltDurch.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxErteiltDurch.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxErteiltDurch.EvrovanOnFocusTextSelected = False
         Me.tbxErteiltDurch.EvrovanProzentAusgabeAktivieren = False
@@ -524,7 +524,7 @@ Partial Class AuftragFuerWebService
         Me.tbxAuszuführendeArbeiten.EvrovanDataBoundProzentBox = False
         Me.tbxAuszuführendeArbeiten.EvrovanFormatEnabled = False
         Me.tbxAuszuführendeArbeiten.EvrovanFormatString = "#,##0.00"
-        Me.tbxAuszuführendeArbeiten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standart
+        Me.tbxAuszuführendeArbeiten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxAuszuführendeArbeiten.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxAuszuführendeArbeiten.EvrovanOnFocusTextSelected = False
         Me.tbxAuszuführendeArbeiten.EvrovanProzentAusgabeAktivieren = False
@@ -722,7 +722,7 @@ Partial Class AuftragFuerWebService
         Me.tbxAusgeführteArbeiten.EvrovanDataBoundProzentBox = False
         Me.tbxAusgeführteArbeiten.EvrovanFormatEnabled = False
         Me.tbxAusgeführteArbeiten.EvrovanFormatString = "#,##0.00"
-        Me.tbxAusgeführteArbeiten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standart
+        Me.tbxAusgeführteArbeiten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxAusgeführteArbeiten.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxAusgeführteArbeiten.EvrovanOnFocusTextSelected = False
         Me.tbxAusgeführteArbeiten.EvrovanProzentAusgabeAktivieren = False
@@ -817,7 +817,7 @@ Partial Class AuftragFuerWebService
         Me.tbxID.EvrovanDataBoundProzentBox = False
         Me.tbxID.EvrovanFormatEnabled = True
         Me.tbxID.EvrovanFormatString = "#,##0.00"
-        Me.tbxID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standart
+        Me.tbxID.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxID.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxID.EvrovanOnFocusTextSelected = False
         Me.tbxID.EvrovanProzentAusgabeAktivieren = False
@@ -841,7 +841,7 @@ Partial Class AuftragFuerWebService
         Me.tbxArtikelNummer.EvrovanDataBoundProzentBox = False
         Me.tbxArtikelNummer.EvrovanFormatEnabled = True
         Me.tbxArtikelNummer.EvrovanFormatString = "#,##0.00"
-        Me.tbxArtikelNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Standart
+        Me.tbxArtikelNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxArtikelNummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxArtikelNummer.EvrovanOnFocusTextSelected = False
         Me.tbxArtikelNummer.EvrovanProzentAusgabeAktivieren = False

@@ -68,9 +68,9 @@ Partial Public Class AuftragFuerWebService
 
             Form_Funktionen.drpLokalenStatusBesetzen(cmbStatus)
             AuftragWebForm = Me
-            MyBase.FelderEinAusBlenden("Büro;", m_Standort = NotebookAbgleich.AuftragsTyp.einStandort)
+            MyBase.FelderEinAusBlenden("Büro;", m_Standort = NotebookAbgleich.AuftragsTyp.Buero)
             Select Case m_Standort
-                Case NotebookAbgleich.AuftragsTyp.einStandort
+                Case NotebookAbgleich.AuftragsTyp.Buero
                     PreiseAnzeigen = True
                     btnExport.Visible = True
                     lblAusstattung.Text = "Ausstattung (nur beim Einsatz der QUATERO WWS)"
@@ -79,7 +79,7 @@ Partial Public Class AuftragFuerWebService
                     cmbStatus.Enabled = True
                     tabs.TabPages.Remove(tabs.TabPages("tabAusstattung"))
                     tabs.TabPages.Remove(tabs.TabPages("tabMesswerte"))
-                Case NotebookAbgleich.AuftragsTyp.mobil
+                Case NotebookAbgleich.AuftragsTyp.Notebook
                     GeräteOptionenLesen()
                     grpRechnungsAdresse.Visible = m_RechnungsAdresseAnzeigen
                     btnBaustelleGleichRgAdr.Visible = m_RechnungsAdresseAnzeigen
@@ -105,7 +105,7 @@ Partial Public Class AuftragFuerWebService
     Public Sub New(ByVal VorgangNummer As String)
         m_BeimLaden = True
         m_BeimAnlegen = False
-        m_Standort = NotebookAbgleich.AuftragsTyp.einStandort
+        m_Standort = NotebookAbgleich.AuftragsTyp.Buero
         m_GeräteNummer = 1
         m_Monteur = ""
         m_AuftragGuid = ""
@@ -132,7 +132,7 @@ Partial Public Class AuftragFuerWebService
     Public Sub New()
         m_BeimLaden = True
         m_BeimAnlegen = False
-        m_Standort = NotebookAbgleich.AuftragsTyp.einStandort
+        m_Standort = NotebookAbgleich.AuftragsTyp.Buero
         m_GeräteNummer = 1
         m_Monteur = ""
         m_AuftragGuid = ""
@@ -158,7 +158,7 @@ Partial Public Class AuftragFuerWebService
     Private Sub WarenkorbAufrufen(Optional ByVal DirektEmpfangen As Boolean = False)
         Dim MonteurNo As Integer
         MonteurNo = m_MonteurNummer
-        If m_Standort = NotebookAbgleich.AuftragsTyp.einStandort Then MonteurNo = 0
+        If m_Standort = NotebookAbgleich.AuftragsTyp.Buero Then MonteurNo = 0
         Dim Korb As Warenkorb = Warenkorb.Create(MonteurNo, Warenkorb.eProgModus.OhneWWS, DirektEmpfangen)
         If MdiParent IsNot Nothing Then Korb.EvrovanFormInMDIParentEnabled = True
         Try
@@ -172,7 +172,7 @@ Partial Public Class AuftragFuerWebService
         AuftragStatusAnsehenSetzen(False, False)
     End Sub
 
-    Private Sub btnAufträgeAbgleich_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnAufträgeAbgleich_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAufträgeAbgleich.Click
         WarenkorbAufrufen()
     End Sub
 
@@ -198,7 +198,7 @@ Partial Public Class AuftragFuerWebService
 
     Private Sub VorgangSenden(ByRef DruckDaten As quatero.Druckengine.clsRegieDatenProvider)
 
-        VorgangSenden(NotebookAbgleich.StatusTyp.einStandort)
+        VorgangSenden(NotebookAbgleich.StatusTyp.Erledigt)
 
         Try
             DruckDaten.DruckMaster.EndDruckengine()
@@ -211,14 +211,14 @@ Partial Public Class AuftragFuerWebService
         End Try
     End Sub
 
-    Private Sub VorgangSenden(Optional ByVal Status As NotebookAbgleich.StatusTyp = NotebookAbgleich.StatusTyp.einStandort)
+    Private Sub VorgangSenden(Optional ByVal Status As NotebookAbgleich.StatusTyp = NotebookAbgleich.StatusTyp.Erledigt)
         Dim blnSended As Boolean
         StatusAnzeigen("Vorgang wird gesendet", True)
-        If m_Standort = NotebookAbgleich.AuftragsTyp.einStandort Then
+        If m_Standort = NotebookAbgleich.AuftragsTyp.Buero Then
             clsAllgemein.Vorgang = m_Vorgang
             blnSended = clsAllgemein.VorgangDirektSenden()
-        ElseIf m_Standort = NotebookAbgleich.AuftragsTyp.mobil Then
-            If Status = NotebookAbgleich.StatusTyp.einStandort Or Status = NotebookAbgleich.StatusTyp.TeilAbgewickelt Then
+        ElseIf m_Standort = NotebookAbgleich.AuftragsTyp.Notebook Then
+            If Status = NotebookAbgleich.StatusTyp.Erledigt Or Status = NotebookAbgleich.StatusTyp.TeilErledigt Then
                 If Not UnterschriftName = "ABBRUCH" Then
                     clsAllgemein.Vorgang = m_Vorgang
                     clsAllgemein.Unterschrift = UnterschriftAsByte
@@ -280,24 +280,24 @@ Partial Public Class AuftragFuerWebService
     End Sub
 
     Private Sub LosGehts(ByVal Status As NotebookAbgleich.StatusTyp)
-        If m_Standort = NotebookAbgleich.AuftragsTyp.mobil Then
+        If m_Standort = NotebookAbgleich.AuftragsTyp.Notebook Then
 
-            If Status = NotebookAbgleich.StatusTyp.einStandort Then
+            If Status = NotebookAbgleich.StatusTyp.Erledigt Then
                 Dim prnt As New Drucken(m_Vorgang, True, Me)
                 prnt.PreiseAnzeigen = PreiseAnzeigen
                 prnt.RechnungsAdresseDrucken = m_RechnungsAdresseAnzeigen
                 prnt.Standort = m_Standort
                 prnt.KleinteileDrucken()
 
-            ElseIf Status = NotebookAbgleich.StatusTyp.TeilAbgewickelt Then
+            ElseIf Status = NotebookAbgleich.StatusTyp.TeilErledigt Then
                 Dim prnt As New Drucken(m_Vorgang, True, Me)
                 prnt.PreiseAnzeigen = PreiseAnzeigen
                 prnt.RechnungsAdresseDrucken = m_RechnungsAdresseAnzeigen
                 prnt.Standort = m_Standort
                 prnt.KleinteileDrucken()
             End If
-        ElseIf m_Standort = NotebookAbgleich.AuftragsTyp.einStandort Then
-            VorgangSenden(NotebookAbgleich.StatusTyp.einStandort)
+        ElseIf m_Standort = NotebookAbgleich.AuftragsTyp.Buero Then
+            VorgangSenden(NotebookAbgleich.StatusTyp.Erledigt)
         End If
     End Sub
 
@@ -307,12 +307,12 @@ Partial Public Class AuftragFuerWebService
         Me.Cursor = Cursors.WaitCursor
         Dim clsSend As New Allgemein
 
-        If m_Standort = NotebookAbgleich.AuftragsTyp.einStandort Then
+        If m_Standort = NotebookAbgleich.AuftragsTyp.Buero Then
             cmbStatus.Text = "auf WEB"
-        ElseIf m_Standort = NotebookAbgleich.AuftragsTyp.mobil Then
-            If Status = NotebookAbgleich.StatusTyp.einStandort Then
+        ElseIf m_Standort = NotebookAbgleich.AuftragsTyp.Notebook Then
+            If Status = NotebookAbgleich.StatusTyp.Erledigt Then
                 cmbStatus.Text = "Sende erledigt"
-            ElseIf Status = NotebookAbgleich.StatusTyp.TeilAbgewickelt Then
+            ElseIf Status = NotebookAbgleich.StatusTyp.TeilErledigt Then
                 cmbStatus.Text = "Sende teilerl."
             End If
 
@@ -323,18 +323,18 @@ Partial Public Class AuftragFuerWebService
         If AuftragSpeichern(False, True, True) Then
             LosGehts(Status)
         Else
-            EvrovanMsgBox.Show("Der Auftrag wurde nicht gespeichert und konnte NICHT an den Quatero Webservice gesendet werden", EvrovanMsgBoxStyle.Fehler)
+            EvrovanMsgBox.Show("Der Auftrag wurde nicht gespeichert und konnte NICHT an den Quatero Webservice gesendet werden", EvrovanMsgBoxStyle.PictureCritical)
         End If
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub btnSenden_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        AuftragSenden(NotebookAbgleich.StatusTyp.einStandort)
+    Private Sub btnSenden_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSenden.Click
+        AuftragSenden(NotebookAbgleich.StatusTyp.Erledigt)
 
 
     End Sub
 
-    Private Sub tbxAuszuführendeArbeiten_TextWurdeGeaendert(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub tbxAuszuführendeArbeiten_TextWurdeGeaendert(ByVal sender As Object, ByVal e As EventArgs) Handles tbxAuszuführendeArbeiten.TextWurdeGeaendert
         SendenEnabledCheck(False)
     End Sub
 
@@ -359,7 +359,7 @@ Partial Public Class AuftragFuerWebService
         End If
     End Sub
 
-    Private Sub btnAufträgeEinblenden_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnAufträgeEinblenden_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAufträgeEinblenden.Click
         grdAufträgeSetzen("", False)
         m_ArchivierteAnzeigen = False
         btnSenden.Visible = True
@@ -393,7 +393,7 @@ Partial Public Class AuftragFuerWebService
         Return _btnDokumente
     End Function
 
-    Private Sub btnDokumente_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnDokumente_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnDokumente.Click
         If UtilString.IsStringLeer(m_Vorgang) = False Then
             Process.Start("explorer.exe", AllgemeineFunktionen.GetDocVerzeichnis(m_Vorgang))
         End If
@@ -410,28 +410,28 @@ Partial Public Class AuftragFuerWebService
         End If
     End Function
 
-    Private Sub btnBaustelleFelderLöschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBaustelleFelderLöschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBaustelleFelderLöschen.Click
         FelderInitBaustelle()
 
     End Sub
 
-    Private Sub btnBRechnungFelderLöschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBRechnungFelderLöschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBRechnungFelderLöschen.Click
         FelderInitRechnung()
     End Sub
 
-    Private Sub grdPositionen_RowValidating(ByVal sender As Object, ByVal e As DataGridViewCellCancelEventArgs)
+    Private Sub grdPositionen_RowValidating(ByVal sender As Object, ByVal e As DataGridViewCellCancelEventArgs) Handles grdPositionen.RowValidating
 
         grdPositionSpeichern()
     End Sub
 
-    Private Sub btnEinstellungen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnEinstellungen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEinstellungen.Click
         Evrovan_WebService_Zugang.Standort = m_Standort
         VorgabenVerwalten.OpenVorgabewerteABAOnlineDialog()
         VorgabenVerwalten.globalVorgabenNachlesen()
 
     End Sub
 
-    Private Sub btnArbeitenDazu_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnArbeitenDazu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnArbeitenDazu.Click
         Dim frm As New TabellenBearbeitenAllgemein()
         frm.TabellenName = "TextBausteine" 'Nicht lokalisieren
         frm.DatenAnzeigen()
@@ -449,7 +449,7 @@ Partial Public Class AuftragFuerWebService
 
         If m_ArtikelGeändert = False Then Exit Sub
         If UtilInt.NumLeer(m_ArtikelIdent) = False Then
-            If EvrovanMsgBox.Show("Artikel", 4, "Speichern", "Abbrechen", "Artikel in Datenbank") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Artikel", 4, "Speichern", "Abbrechen", "Artikel in Datenbank") = EvrovanMsgBoxResult.EvrovanYes Then
                 Dim VKKz As Integer = 0
                 If UtilString.NZ(cmbArtikelArt.Text) = "LP" Then
                     VKKz = 60
@@ -459,33 +459,33 @@ Partial Public Class AuftragFuerWebService
                                               "', Text3='" & Replace(UtilString.Left(UtilString.NZ(tbxText3.Text), 40), "'", "''") & "'" & _
                                               " ,MengenEinheit='" & Replace(UtilString.Left(UtilString.NZ(cbxMengeneinheit.Text), 4), "'", "''") & "',Brutto=" & UtilString.ReplaceKomma(CStr(UtilDouble.NZ(tbxVk.Text))) & _
                                               " WHERE Nummer=" & m_ArtikelIdent
-                RegieAuftrag.SqlConnector.RunSql(strSql)
+                RegieDaten.RegieAuftrag.SqlConnector.RunSql(strSql)
                 m_ArtikelGeändert = False
             End If
         End If
 
     End Sub
 
-    Private Sub btnSpeichern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSpeichern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpeichern.Click
         m_ArtikelGeändert = True
         ArtikelDatenSpeichern()
 
     End Sub
 
-    Private Sub tbxVk_TextDurchEingabeGeaendert(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbxVk_TextDurchEingabeGeaendert(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbxVk.TextDurchEingabeGeaendert
         If sender.ToString = "tbxText1" Or sender.ToString = "tbxText2" Or sender.ToString = "tbxText3" Then
             If tbxText1.Text.Length > 40 Then
-                EvrovanMsgBox.Show("Kurztext maximal 40 Zeichen", EvrovanMsgBoxStyle.Fehler)
+                EvrovanMsgBox.Show("Kurztext maximal 40 Zeichen", EvrovanMsgBoxStyle.PictureCritical)
                 tbxText1.Focus()
                 Exit Sub
             End If
             If tbxText2.Text.Length > 40 Then
-                EvrovanMsgBox.Show("Kurztext maximal 40 Zeichen", EvrovanMsgBoxStyle.Fehler)
+                EvrovanMsgBox.Show("Kurztext maximal 40 Zeichen", EvrovanMsgBoxStyle.PictureCritical)
                 tbxText2.Focus()
                 Exit Sub
             End If
             If tbxText3.Text.Length > 40 Then
-                EvrovanMsgBox.Show("Kurztext maximal 40 Zeichen", EvrovanMsgBoxStyle.Fehler)
+                EvrovanMsgBox.Show("Kurztext maximal 40 Zeichen", EvrovanMsgBoxStyle.PictureCritical)
                 tbxText3.Focus()
                 Exit Sub
             End If
@@ -495,7 +495,7 @@ Partial Public Class AuftragFuerWebService
         m_ArtikelGeändert = True
     End Sub
 
-    Private Sub btnAbbrechen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAbbrechen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbbrechen.Click
         AuftragStatusAnsehenSetzen(False, False)
     End Sub
 
@@ -532,14 +532,14 @@ Partial Public Class AuftragFuerWebService
 
     End Sub
 
-    Private Sub grdAufträge_Sorted(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub grdAufträge_Sorted(ByVal sender As Object, ByVal e As EventArgs) Handles grdAufträge.Sorted
         If Not m_BeimLaden Then
             ZeilenHöheFürGridSetzen()
         End If
 
     End Sub
 
-    Private Sub btnTerminanfrage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnTerminanfrage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTerminanfrage.Click
         Dim blnTermin As Boolean
 
         blnTermin = True
@@ -556,7 +556,7 @@ Partial Public Class AuftragFuerWebService
 
     End Sub
 
-    Private Sub btnFelderLeer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFelderLeer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFelderLeer.Click
         PositionsInit(Nothing, False)
     End Sub
 
@@ -564,27 +564,27 @@ Partial Public Class AuftragFuerWebService
         grdAufträgeSetzen(UtilString.NZ(Vorgang), False)
     End Sub
 
-    Private Sub btnSendenTeil_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSendenTeil_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSendenTeil.Click
         tabs.SelectedTab = tabAuftrag
         Me.Refresh()
-        AuftragSenden(NotebookAbgleich.StatusTyp.TeilAbgewickelt)
+        AuftragSenden(NotebookAbgleich.StatusTyp.TeilErledigt)
     End Sub
 
-    Private Sub btnAblehnen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAblehnen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAblehnen.Click
         tabs.SelectedTab = tabAuftrag
         Me.Refresh()
         AuftragLöschen()
     End Sub
 
-    Private Sub btnDirektSenden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDirektSenden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDirektSenden.Click
         'Direkt Senden braucht es eigentlich Garnicht mher
 
         tabs.SelectedTab = tabAuftrag
         Me.Refresh()
-        AuftragSenden(NotebookAbgleich.StatusTyp.einStandort)
+        AuftragSenden(NotebookAbgleich.StatusTyp.Erledigt)
     End Sub
 
-    Private Sub btnDirektEmpfangen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDirektEmpfangen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDirektEmpfangen.Click
         tabs.SelectedTab = tabAuftrag
         Me.Refresh()
         Me.Cursor = Cursors.WaitCursor
@@ -595,15 +595,15 @@ Partial Public Class AuftragFuerWebService
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub tbxAusgeführteArbeiten_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
-        If m_Standort = NotebookAbgleich.AuftragsTyp.mobil Then
+    Private Sub tbxAusgeführteArbeiten_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tbxAusgeführteArbeiten.KeyDown
+        If m_Standort = NotebookAbgleich.AuftragsTyp.Notebook Then
             If Not btnSenden.Enabled Then
                 SendenEnabledCheck(False)
             End If
         End If
     End Sub
 
-    Private Sub tbxAusgeführteArbeiten_TextDurchEingabeGeaendert(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub tbxAusgeführteArbeiten_TextDurchEingabeGeaendert(ByVal sender As Object, ByVal e As EventArgs) Handles tbxAusgeführteArbeiten.TextDurchEingabeGeaendert
         SendenEnabledCheck(False)
     End Sub
 End Class

@@ -24,7 +24,7 @@ Partial Class AuftragFuerWebService
         Me.tbxRevNummer.EvrovanDataBoundProzentBox = False
         Me.tbxRevNummer.EvrovanFormatEnabled = True
         Me.tbxRevNummer.EvrovanFormatString = "#,##0.00"
-        Me.tbxRevNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanWert
+        Me.tbxRevNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxRevNummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxRevNummer.EvrovanOnFocusTextSelected = False
         Me.tbxRevNummer.EvrovanProzentAusgabeAktivieren = False
@@ -47,7 +47,7 @@ Partial Class AuftragFuerWebService
         Me.HKZ.EvrovanDataBoundProzentBox = False
         Me.HKZ.EvrovanFormatEnabled = True
         Me.HKZ.EvrovanFormatString = "#,##0.00"
-        Me.HKZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanWert
+        Me.HKZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.HKZ.EvrovanOnFocusCursorOnTextEnd = False
         Me.HKZ.EvrovanOnFocusTextSelected = False
         Me.HKZ.EvrovanProzentAusgabeAktivieren = False
@@ -208,7 +208,7 @@ Partial Class AuftragFuerWebService
 
         Me.grdPositionen.EvrovanDGVEditColumns = Nothing
         Me.grdPositionen.EvrovanDGVRegistryKey = "ABA_Online_PositionenWEB_01"
-        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.EVROVAN_DGVSO_ColWidth
+        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidth
         Me.grdPositionen.TabIndex = 25
         Me.grdPositionen.Tag = "PositionsDaten"
         ' 
@@ -305,7 +305,7 @@ Partial Class AuftragFuerWebService
         Me.tbxMesswerte.EvrovanDataBoundProzentBox = False
         Me.tbxMesswerte.EvrovanFormatEnabled = False
         Me.tbxMesswerte.EvrovanFormatString = "#,##0.00"
-        Me.tbxMesswerte.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanWert
+        Me.tbxMesswerte.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxMesswerte.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxMesswerte.EvrovanOnFocusTextSelected = False
         Me.tbxMesswerte.EvrovanProzentAusgabeAktivieren = False
@@ -326,7 +326,7 @@ Partial Class AuftragFuerWebService
         Me.tbxAusstattung.EvrovanDataBoundProzentBox = False
         Me.tbxAusstattung.EvrovanFormatEnabled = False
         Me.tbxAusstattung.EvrovanFormatString = "#,##0.00"
-        Me.tbxAusstattung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanWert
+        Me.tbxAusstattung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxAusstattung.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxAusstattung.EvrovanOnFocusTextSelected = False
         Me.tbxAusstattung.EvrovanProzentAusgabeAktivieren = False
@@ -347,7 +347,7 @@ Partial Class AuftragFuerWebService
         Me.tbxHistorie.EvrovanDataBoundProzentBox = False
         Me.tbxHistorie.EvrovanFormatEnabled = False
         Me.tbxHistorie.EvrovanFormatString = "#,##0.00"
-        Me.tbxHistorie.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanWert
+        Me.tbxHistorie.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxHistorie.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxHistorie.EvrovanOnFocusTextSelected = False
         Me.tbxHistorie.EvrovanProzentAusgabeAktivieren = False
@@ -379,7 +379,7 @@ Partial Class AuftragFuerWebService
         Me.tbxBeschreibung.EvrovanDataBoundProzentBox = False
         Me.tbxBeschreibung.EvrovanFormatEnabled = False
         Me.tbxBeschreibung.EvrovanFormatString = "#,##0.00"
-        Me.tbxBeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanWert
+        Me.tbxBeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxBeschreibung.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxBeschreibung.EvrovanOnFocusTextSelected = False
         Me.tbxBeschreibung.EvrovanProzentAusgabeAktivieren = False
@@ -454,7 +454,7 @@ Partial Class AuftragFuerWebService
         Me.grdAusstattung.EvrovanDGVColsNotInvisible = Nothing
         Me.grdAusstattung.EvrovanDGVEditColumns = Nothing
         Me.grdAusstattung.EvrovanDGVRegistryKey = ""
-        Me.grdAusstattung.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.EVROVAN_DGVSO_FilterSort
+        Me.grdAusstattung.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdAusstattung.TabIndex = 26
         Me.grdAusstattung.Tag = "AusstattungDaten"
         ' 
@@ -534,7 +534,7 @@ Partial Class AuftragFuerWebService
         Me.grdMesswerte.EvrovanDGVColsNotInvisible = Nothing
         Me.grdMesswerte.EvrovanDGVEditColumns = Nothing
         Me.grdMesswerte.EvrovanDGVRegistryKey = ""
-        Me.grdMesswerte.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.EVROVAN_DGVSO_FilterSort
+        Me.grdMesswerte.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdMesswerte.TabIndex = 27
         Me.grdMesswerte.Tag = "MesswerteDaten"
         ' 
@@ -727,7 +727,7 @@ Partial Class AuftragFuerWebService
         Me.tbxStatusZeile.EvrovanDataBoundProzentBox = False
         Me.tbxStatusZeile.EvrovanFormatEnabled = False
         Me.tbxStatusZeile.EvrovanFormatString = "#,##0.00"
-        Me.tbxStatusZeile.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanWert
+        Me.tbxStatusZeile.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxStatusZeile.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxStatusZeile.EvrovanOnFocusTextSelected = False
         Me.tbxStatusZeile.EvrovanProzentAusgabeAktivieren = False
@@ -749,7 +749,7 @@ Partial Class AuftragFuerWebService
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = -214
         Me.EvrovanFormTabWithEnterEnabled = True
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.EVROVAN_FORM
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         CType(Me.BsAufträge, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Menue.ResumeLayout(False)
         Me.Menue.PerformLayout()

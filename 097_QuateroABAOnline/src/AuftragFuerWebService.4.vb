@@ -21,7 +21,7 @@ Imports DGVK = Quatero.Basis.FormsCore
 Partial Public Class AuftragFuerWebService
     Inherits Quatero.Basis.Forms.EvrovanForm
 
-    Private Sub btnDrucken_Click(sender As Object, e As EventArgs)
+    Private Sub btnDrucken_Click(sender As Object, e As EventArgs) Handles btnDrucken.Click
 
         If UtilString.IsStringLeer(m_Vorgang) = False Then
 
@@ -33,29 +33,29 @@ Partial Public Class AuftragFuerWebService
             clsDrucken.KleinteileDrucken()
         Else
 
-            EvrovanMsgBox.Show("Es wurde kein Vorgang zum Drucken ausgewählt", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Es wurde kein Vorgang zum Drucken ausgewählt", EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
     End Sub
 
-    Private Sub tbxMenge_TextDurchEingabeGeaendert(sender As Object, e As EventArgs)
+    Private Sub tbxMenge_TextDurchEingabeGeaendert(sender As Object, e As EventArgs) Handles tbxMenge.TextDurchEingabeGeaendert
 
         If UtilDouble.NumLeer(tbxMenge.Text) Then
 
-            EvrovanMsgBox.Show("Im Mengenfeld sind nur Zahlen zugelassen", EvrovanMsgBoxStyle.AutoCloseTimeOut)
+            EvrovanMsgBox.Show("Im Mengenfeld sind nur Zahlen zugelassen", EvrovanMsgBoxStyle.ButtonOKOnly)
             tbxMenge.Focus()
         End If
     End Sub
 
-    Private Sub tbxBestellNr_TextDurchEingabeGeaendert(sender As Object, e As EventArgs)
+    Private Sub tbxBestellNr_TextDurchEingabeGeaendert(sender As Object, e As EventArgs) Handles tbxBestellNr.TextDurchEingabeGeaendert
 
         If tbxBestellNr.Text.Length > 15 Then
 
             ' This only warns; the text is not shortened.
-            EvrovanMsgBox.Show("Bestellnummer maximal 15 Zeichen", EvrovanMsgBoxStyle.Exclamation + EvrovanMsgBoxStyle.AutoCloseTimeOut)
+            EvrovanMsgBox.Show("Bestellnummer maximal 15 Zeichen", EvrovanMsgBoxStyle.PictureExclamation)
         End If
     End Sub
 
-    Private Sub btnExport_Click(sender As Object, e As EventArgs)
+    Private Sub btnExport_Click(sender As Object, e As EventArgs) Handles btnExport.Click
 
         ' Pending changes are saved first, so the export reads the current state of the order.
         If MussSpeichern Then AuftragSpeichern(False, False, False)
@@ -66,32 +66,32 @@ Partial Public Class AuftragFuerWebService
             clsAllgemein.VorgangExportieren()
         Else
 
-            EvrovanMsgBox.Show("Es wurde kein aktuelle Vorgang gewählt", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Es wurde kein aktuelle Vorgang gewählt", EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
 
-        If CBool(EvrovanMsgBox.Show("Soll der Auftrag als erledigt markiert werden", EvrovanMsgBoxStyle.YesNo + EvrovanMsgBoxStyle.Exclamation,
+        If CBool(EvrovanMsgBox.Show("Soll der Auftrag als erledigt markiert werden", EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.PictureExclamation,
                                  "Auf erledigt setzen", "In Liste behalten", "Aus Liste entfernen")) Then popUp_AuftragErledigt()
     End Sub
 
-    Private Sub cbxMobilesGerät_SelectionChangeCommitted(sender As Object, e As EventArgs)
+    Private Sub cbxMobilesGerät_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cbxMobilesGerät.SelectionChangeCommitted
 
         SendenEnabledCheck(False)
     End Sub
 
-    Private Sub cbxMobilesGerät_SelectedValueChanged(sender As Object, e As EventArgs)
+    Private Sub cbxMobilesGerät_SelectedValueChanged(sender As Object, e As EventArgs) Handles cbxMobilesGerät.SelectedValueChanged
         SendenEnabledCheck(False)
     End Sub
 
-    Private Sub btnAgbs_Click(sender As Object, e As EventArgs)
+    Private Sub btnAgbs_Click(sender As Object, e As EventArgs) Handles btnAgbs.Click
 
         If UtilString.IsStringLeer(VorgabenVerwalten.globalVorgaben.Warenkorb_AGBDatei) = True Then
 
-            EvrovanMsgBox.Show("Es wurde noch keine AGB Datei in den Vorgaben hinterlegt", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Es wurde noch keine AGB Datei in den Vorgaben hinterlegt", EvrovanMsgBoxStyle.ButtonOKOnly)
         Else
 
             If FileIO.FileSystem.FileExists(VorgabenVerwalten.globalVorgaben.Warenkorb_AGBDatei) = False Then
 
-                EvrovanMsgBox.Show("Die AGB Datei:" & VorgabenVerwalten.globalVorgaben.Warenkorb_AGBDatei & " ist nicht vorhanden", EvrovanMsgBoxStyle.OkOnly)
+                EvrovanMsgBox.Show("Die AGB Datei:" & VorgabenVerwalten.globalVorgaben.Warenkorb_AGBDatei & " ist nicht vorhanden", EvrovanMsgBoxStyle.ButtonOKOnly)
             Else
 
                 Try
@@ -115,7 +115,7 @@ Partial Public Class AuftragFuerWebService
         ' If the field is empty, the new text replaces it without a prompt. Otherwise the user
         ' chooses between appending and replacing.
         If UtilString.IsStringLeer(tbxAusgeführteArbeiten.Text) = False Then Anfügen = EvrovanMsgBox.Show("Ausgeführte Arbeiten sind schon ausgefüllt möchten Sie ...",
-                                EvrovanMsgBoxStyle.YesNo, "Text anhängen", "als neuen Text einsetzen", "Ausgeführte Arbeiten bestimmen") = EvrovanMsgBoxResult.Yes
+                                EvrovanMsgBoxStyle.ButtonYesNo, "Text anhängen", "als neuen Text einsetzen", "Ausgeführte Arbeiten bestimmen") = EvrovanMsgBoxResult.EvrovanYes
 
         If Anfügen = False Then
 
@@ -127,10 +127,10 @@ Partial Public Class AuftragFuerWebService
         End If
     End Function
 
-    Private Sub cboAusgeführteArbeiten_TextWurdeGeaendert(sender As Object, e As EventArgs)
+    Private Sub cboAusgeführteArbeiten_TextWurdeGeaendert(sender As Object, e As EventArgs) Handles cboAusgeführteArbeiten.TextWurdeGeaendert
     End Sub
 
-    Private Sub cboAusgeführteArbeiten_SelectionChangeCommitted(sender As Object, e As EventArgs)
+    Private Sub cboAusgeführteArbeiten_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cboAusgeführteArbeiten.SelectionChangeCommitted
 
         tbxAusgeführteArbeiten.Text = AusgeführtBasteln(UtilString.NZ(cboAusgeführteArbeiten.Text))
     End Sub
@@ -142,11 +142,11 @@ Partial Public Class AuftragFuerWebService
         If adr IsNot Nothing Then
 
             FelderInitBaustelle()
-            Vorgang_BausstellenAdressDatenAnzeigen(adr)
+            BaustelleAdressFelderLesen(adr)
 
             ' When the invoice address is hidden on a Baustelle order, the invoice address follows
             ' the site address.
-            If m_RechnungsAdresseAnzeigen = False AndAlso m_Standort = AuftragsTyp.Baustelle Then RechnungGleichBaustelle()
+            If m_RechnungsAdresseAnzeigen = False AndAlso m_Standort = AuftragsTyp.Montage Then RechnungGleichBaustelle()
         End If
     End Sub
 
@@ -165,18 +165,18 @@ Partial Public Class AuftragFuerWebService
         ' The prompts appear only when at least one order is parked in the outbox.
         If EvrovanWarenKorb.AuftragsDaten.AnzahlAufträgeImPostausgang > 0 Then
 
-            If EvrovanMsgBox.Show("Lokales Postausgangsverzeichnis vor dem Senden öffnen (hier sehen Sie alle geparkten Aufträge)", EvrovanMsgBoxStyle.YesNo + EvrovanMsgBoxStyle.Exclamation + EvrovanMsgBoxStyle.Question,
-                "Verzeichnis öffnen", "nicht öffnen", "ABA_AUFTRAG_Webservice", "Postausgang", "Geparkte Vorgänge prüfen") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Lokales Postausgangsverzeichnis vor dem Senden öffnen (hier sehen Sie alle geparkten Aufträge)", EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.PictureExclamation + EvrovanMsgBoxStyle.ButtonYesNo,
+                "Verzeichnis öffnen", "nicht öffnen", "ABA_AUFTRAG_Webservice", "Postausgang", "Geparkte Vorgänge prüfen") = EvrovanMsgBoxResult.EvrovanYes Then
 
                 Diagnostics.Process.Start("explorer.exe", AllgemeineFunktionen.GetPostausgangVerzeichnis)
             End If
 
             Dim Antwort As EvrovanMsgBoxResult
 
-            Antwort = EvrovanMsgBox.Show("Möchten Sie die Aufträge aus dem Postausgang jetzt an den quatero Webservice übertragen", EvrovanMsgBoxStyle.YesNo,
+            Antwort = EvrovanMsgBox.Show("Möchten Sie die Aufträge aus dem Postausgang jetzt an den quatero Webservice übertragen", EvrovanMsgBoxStyle.ButtonYesNo,
                                       "Postausgang senden", "Abbrechen", "Postausgang senden")
 
-            If Antwort = EvrovanMsgBoxResult.Yes Then
+            If Antwort = EvrovanMsgBoxResult.EvrovanYes Then
 
                 clsAllgemein.PostausgangSendenSarten()
                 ' The caption is refreshed with the count left in the outbox after sending.
@@ -186,7 +186,7 @@ Partial Public Class AuftragFuerWebService
 
         Else
 
-            EvrovanMsgBox.Show("Es befinden sich zur Zeit keine Aufträge im Postausgang", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Es befinden sich zur Zeit keine Aufträge im Postausgang", EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
     End Sub
 
@@ -195,7 +195,7 @@ Partial Public Class AuftragFuerWebService
         ' Clears the position fields before the search opens.
         PositionsInit(Nothing, False)
 
-        Dim frmSuche As New Artikel_Suchen(True, AufrufModul.Regieeditor, "", "", False, False)
+        Dim frmSuche As New Artikel.Artikel_Suchen(True, AufrufModul.Regie, "", "", False, False)
         frmSuche.TopMost = True
         frmSuche.ShowDialog()
 
@@ -217,12 +217,12 @@ Partial Public Class AuftragFuerWebService
         End If
     End Sub
 
-    Private Sub btnArtikelSuchen_Click(sender As Object, e As EventArgs)
+    Private Sub btnArtikelSuchen_Click(sender As Object, e As EventArgs) Handles btnArtikelSuchen.Click
 
         ArtikelSuchen()
     End Sub
 
-    Private Sub tbxSuchBegriff_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub tbxSuchBegriff_KeyDown(sender As Object, e As KeyEventArgs) Handles tbxSuchBegriff.KeyDown
 
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
 
@@ -234,7 +234,7 @@ Partial Public Class AuftragFuerWebService
         End If
     End Sub
 
-    Private Sub btnSucheLöschen_Click(sender As Object, e As EventArgs)
+    Private Sub btnSucheLöschen_Click(sender As Object, e As EventArgs) Handles btnSucheLöschen.Click
 
         m_Suchbegriff = ""
         tbxSuchBegriff.Text = ""
@@ -291,8 +291,8 @@ Partial Public Class AuftragFuerWebService
 
             If IO.File.Exists(NewFilNam) Then
 
-                If EvrovanMsgBox.Show("Die Datei: " & NewFilNam & " ist schon vorhanden", EvrovanMsgBoxStyle.YesNo,
-                                  "Überschreiben", "Abbrechen", "Datei vorhanden") = EvrovanMsgBoxResult.Yes Then
+                If EvrovanMsgBox.Show("Die Datei: " & NewFilNam & " ist schon vorhanden", EvrovanMsgBoxStyle.ButtonYesNo,
+                                  "Überschreiben", "Abbrechen", "Datei vorhanden") = EvrovanMsgBoxResult.EvrovanYes Then
 
                     ' FileSystem.CopyFile without an overwrite flag throws if the target exists,
                     ' so the old file must be removed first.
@@ -322,9 +322,9 @@ Partial Public Class AuftragFuerWebService
             If adr IsNot Nothing Then
 
                 FelderInitBaustelle()
-                Vorgang_BausstellenAdressDatenAnzeigen(adr)
+                BaustelleAdressFelderLesen(adr)
 
-                If m_RechnungsAdresseAnzeigen = False AndAlso m_Standort = AuftragsTyp.Baustelle Then RechnungGleichBaustelle()
+                If m_RechnungsAdresseAnzeigen = False AndAlso m_Standort = AuftragsTyp.Montage Then RechnungGleichBaustelle()
 
             End If
         End If
@@ -362,7 +362,7 @@ Partial Public Class AuftragFuerWebService
         End If
     End Sub
 
-    Private Sub grdPositionen_RowEnter(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub grdPositionen_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles grdPositionen.RowEnter
 
         Try
 
@@ -383,22 +383,22 @@ Partial Public Class AuftragFuerWebService
         End Try
     End Sub
 
-    Private Sub btnSendenDokumente_Click(sender As Object, e As EventArgs)
+    Private Sub btnSendenDokumente_Click(sender As Object, e As EventArgs) Handles btnSendenDokumente.Click
 
-        If EvrovanMsgBox.Show("Möchten Sie jetzt die gespeicherten Dokumente an den Quatero Webservice übertragen", EvrovanMsgBoxStyle.YesNo, "Dokumente übertragen", "später", "Daten senden") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Möchten Sie jetzt die gespeicherten Dokumente an den Quatero Webservice übertragen", EvrovanMsgBoxStyle.ButtonYesNo, "Dokumente übertragen", "später", "Daten senden") = EvrovanMsgBoxResult.EvrovanYes Then
 
             Dim clsWK As New EvrovanWarenKorb(m_MonteurNummer, 0)
             Dim Dokumente As New EvrovanWarenKorb.Dokumente(clsWK)
             Dokumente.DokumenteSendenVomNote()
 
-            EvrovanMsgBox.Show("Übertragung beendet", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Übertragung beendet", EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
     End Sub
 
     Private Sub AllePositionenLöschen()
 
-        If EvrovanMsgBox.Show("Achtung - Sie beabsichtigen alle Positionen des Auftrags zu löschen", EvrovanMsgBoxStyle.YesNo + EvrovanMsgBoxStyle.DefaultButton2 + EvrovanMsgBoxStyle.Exclamation + EvrovanMsgBoxStyle.AutoCloseTimeOut,
-                           "Alles löschen", "Abbrechen", "Position löschen") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Achtung - Sie beabsichtigen alle Positionen des Auftrags zu löschen", EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.DefaultButtonNo + EvrovanMsgBoxStyle.PictureExclamation,
+                           "Alles löschen", "Abbrechen", "Position löschen") = EvrovanMsgBoxResult.EvrovanYes Then
 
             ' Single quotes in the Vorgang number are doubled to keep the SQL string literal
             ' intact.
@@ -412,7 +412,7 @@ Partial Public Class AuftragFuerWebService
         ' A position is deleted only when an ID has been set.
         If UtilInt.NumLeer(m_AktPosID) = False Then
 
-            If EvrovanMsgBox.Show("Möchten Sie die aktuelle Position löschen", EvrovanMsgBoxStyle.YesNo, "Löschen", "Abbrechen", "Position löschen") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Möchten Sie die aktuelle Position löschen", EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Abbrechen", "Position löschen") = EvrovanMsgBoxResult.EvrovanYes Then
 
                 SqlConnector.RunSql("DELETE FROM KleinteilElemente WHERE KopfNummer='" & UtilString.NZ(m_Vorgang).Replace("'", "''") & "' AND ID=" & m_AktPosID)
                 PositionenGridSetzen()
@@ -420,7 +420,7 @@ Partial Public Class AuftragFuerWebService
         End If
     End Sub
 
-    Private Sub grdPositionen_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub grdPositionen_MouseClick(sender As Object, e As MouseEventArgs) Handles grdPositionen.MouseClick
 
         ' Clicks are ignored until the grid is bound. A right-click still opens the menu when it
         ' lands outside any row.
@@ -443,13 +443,13 @@ Partial Public Class AuftragFuerWebService
         End If
     End Sub
 
-    Private Sub btnUGLDateiAuswählen_Click(sender As Object, e As EventArgs)
+    Private Sub btnUGLDateiAuswählen_Click(sender As Object, e As EventArgs) Handles btnUGLDateiAuswählen.Click
 
         Dim DatenVon As New UGLDatenVerarbeiten_NoteBook(m_Vorgang)
         PositionenGridSetzen()
     End Sub
 
-    Private Sub btnAusstattungPlus_Click(sender As Object, e As EventArgs)
+    Private Sub btnAusstattungPlus_Click(sender As Object, e As EventArgs) Handles btnAusstattungPlus.Click
 
         If grdAusstattung.Visible = False Then Exit Sub
         ' Commits a cell still being edited, so its ZeilenNr is seen by the scan below.
@@ -542,7 +542,7 @@ Partial Public Class AuftragFuerWebService
         End If
     End Sub
 
-    Private Sub btnMesswerteDazu_Click(sender As Object, e As EventArgs)
+    Private Sub btnMesswerteDazu_Click(sender As Object, e As EventArgs) Handles btnMesswerteDazu.Click
 
         If grdMesswerte.Visible = False Then Exit Sub
         grdMesswerte.EndEdit()
@@ -552,7 +552,7 @@ Partial Public Class AuftragFuerWebService
 
         If dt Is Nothing Then
 
-            EvrovanMsgBox.Show("Es wurden keine Messwert-Infos übergeben - Anlegen nicht möglich", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Es wurden keine Messwert-Infos übergeben - Anlegen nicht möglich", EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
 
@@ -570,26 +570,24 @@ Partial Public Class AuftragFuerWebService
         grdMesswerte.Refresh()
     End Sub
 
-    Private Sub btnAusstattungMinus_Click(sender As Object, e As EventArgs)
+    Private Sub btnAusstattungMinus_Click(sender As Object, e As EventArgs) Handles btnAusstattungMinus.Click
 
         If grdAusstattung.Visible = False Then Exit Sub
 
-        If EvrovanMsgBox.Show("Zeile: " & grdAusstattung.Rows(m_AktAusstattungIndex).Cells("ZeilenNr").Value & " wiklich aus der Ausstattung löschen", EvrovanMsgBoxStyle.YesNo,
-                           " Ausstattungsmerkmal löschen", "Abbrechen", "Löschen") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Zeile: " & grdAusstattung.Rows(m_AktAusstattungIndex).Cells("ZeilenNr").Value & " wiklich aus der Ausstattung löschen", EvrovanMsgBoxStyle.ButtonYesNo,
+                           " Ausstattungsmerkmal löschen", "Abbrechen", "Löschen") = EvrovanMsgBoxResult.EvrovanYes Then
 
             ' The row is flagged for deletion rather than removed. The save applies the flag and
             ' the reload refreshes the grid.
-            grdAusstattung.Rows(m_AktAusstattungIndex).Cells("Status").Value = KT_ABA_Notebook.eStatus.Löschen
+            grdAusstattung.Rows(m_AktAusstattungIndex).Cells("Status").Value = KT_ABA_Notebook.eStatus.Gelöscht
             grdAusstattungSpeichern()
             grdAusstattungSetzen()
         End If
 
     End Sub
 
-    Private Property m_AktMesswertIndex As Int32
-    Private Property m_AktMesswertZeile As Int32
 
-    Private Sub grdMesswerte_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub grdMesswerte_MouseClick(sender As Object, e As MouseEventArgs) Handles grdMesswerte.MouseClick
 
         If grdMesswerte.DataSource Is Nothing Then Exit Sub
 
@@ -611,9 +609,8 @@ Partial Public Class AuftragFuerWebService
         End If
     End Sub
 
-    Private Property m_AktAusstattungIndex As Int32
 
-    Private Sub grdAusstattung_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub grdAusstattung_MouseClick(sender As Object, e As MouseEventArgs) Handles grdAusstattung.MouseClick
 
         If grdAusstattung.DataSource Is Nothing OrElse grdAusstattung.Rows.Count = 0 Then Exit Sub
 

@@ -45,10 +45,10 @@ Partial Public Class AuftragFuerWebService : Inherits EvrovanForm
         If grd.Name = "grdMesswerte" Then StatusSpaltenName = "clmStatus"
 
         If EvrovanMsgBox.Show("Möchten Sie den Status zurücksetzen.",
-                           EvrovanMsgBoxStyle.YesNo,
+                           EvrovanMsgBoxStyle.ButtonYesNo,
                            "Status ändern",
                            "Abbrechen",
-                           "Änderungen nicht spreichern") = EvrovanMsgBoxResult.Yes Then
+                           "Änderungen nicht spreichern") = EvrovanMsgBoxResult.EvrovanYes Then
 
             ' This check runs only after the user has confirmed.
             If grd.DataSource Is Nothing OrElse grd.Rows.Count = 0 Then Exit Sub
@@ -56,11 +56,11 @@ Partial Public Class AuftragFuerWebService : Inherits EvrovanForm
             ' Each undo steps back one stage: Inventur becomes Repariert, and Repariert becomes
             ' Pruefung. An Ausstattung row is removed entirely. A row already in Pruefung is left
             ' unchanged.
-            If grd.Rows(ZeilenIndex).Cells(StatusSpaltenName).Value = KT_ABA_Notebook.eStatus.Inventur Then
-                grd.Rows(ZeilenIndex).Cells(StatusSpaltenName).Value = KT_ABA_Notebook.eStatus.Repariert
-            ElseIf grd.Rows(ZeilenIndex).Cells(StatusSpaltenName).Value = KT_ABA_Notebook.eStatus.Repariert Then
-                grd.Rows(ZeilenIndex).Cells(StatusSpaltenName).Value = KT_ABA_Notebook.eStatus.Pruefung
-            ElseIf grd.Rows(ZeilenIndex).Cells(StatusSpaltenName).Value = KT_ABA_Notebook.eStatus.Ausstattung Then
+            If grd.Rows(ZeilenIndex).Cells(StatusSpaltenName).Value = KT_ABA_Notebook.eStatus.Gelöscht Then
+                grd.Rows(ZeilenIndex).Cells(StatusSpaltenName).Value = KT_ABA_Notebook.eStatus.Bearbeitet
+            ElseIf grd.Rows(ZeilenIndex).Cells(StatusSpaltenName).Value = KT_ABA_Notebook.eStatus.Bearbeitet Then
+                grd.Rows(ZeilenIndex).Cells(StatusSpaltenName).Value = KT_ABA_Notebook.eStatus.Nixgeändert
+            ElseIf grd.Rows(ZeilenIndex).Cells(StatusSpaltenName).Value = KT_ABA_Notebook.eStatus.Neu Then
                 ' Removing the row shifts the index of every row below it.
                 grd.Rows.RemoveAt(ZeilenIndex)
             End If
@@ -68,62 +68,57 @@ Partial Public Class AuftragFuerWebService : Inherits EvrovanForm
     End Sub
 
 
-    Private Sub btnRückgängigMesswerte_Click(sender As Object, e As EventArgs)
+    Private Sub btnRückgängigMesswerte_Click(sender As Object, e As EventArgs) Handles btnRückgängigMesswerte.Click
         If grdMesswerte.Visible = False Then Exit Sub
         Call StatusRückgängig(grdMesswerte, (m_AktMesswertIndex))
     End Sub
 
-    Private Sub btnRückgängigAusstattung_Click(sender As Object, e As EventArgs)
+    Private Sub btnRückgängigAusstattung_Click(sender As Object, e As EventArgs) Handles btnRückgängigAusstattung.Click
         If grdAusstattung.Visible = False Then Exit Sub
         Call StatusRückgängig(grdAusstattung, (m_AktAusstattungIndex))
     End Sub
 
-    Private Sub grdMesswerte_DataError(sender As Object, e As DataGridViewDataErrorEventArgs)
+    Private Sub grdMesswerte_DataError(sender As Object, e As DataGridViewDataErrorEventArgs) Handles grdMesswerte.DataError
         MsgBox("Falscher Eingabewert", MsgBoxStyle.Exclamation, "Achtung")
         e.Cancel = True
     End Sub
 
-    Private Sub grdAusstattung_DataError(sender As Object, e As DataGridViewDataErrorEventArgs)
+    Private Sub grdAusstattung_DataError(sender As Object, e As DataGridViewDataErrorEventArgs) Handles grdAusstattung.DataError
         MsgBox("Falscher Eingabewert", MsgBoxStyle.Exclamation, "Achtung")
         e.Cancel = True
     End Sub
 
-    ''' <summary>
-    ''' While this is True, Messwerte cell changes are ignored, so values written during saving do
-    ''' not start another save.
-    ''' </summary>
-    Private Property m_BeimMesswerteSpeichern As Boolean
 
-    Private Sub grdMesswerte_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub grdMesswerte_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles grdMesswerte.CellValueChanged
         ' Changes are only handled in Bearbeiten mode. Unlike Ausstattung, Messwerte also skips
         ' while its own save is running.
         If grdMesswerte Is Nothing OrElse grdMesswerte.Rows.Count <= 0 OrElse m_BearbeitungsStatus <> BearbteitungsStatus.Bearbeiten OrElse m_BeimMesswerteSpeichern Then Exit Sub
         ' Editing a row still in Pruefung marks it Repariert unless an undo is in progress.
         ' Writing the cell raises this event again, but that pass sees Repariert and does not
         ' loop.
-        If (grdMesswerte.Rows(e.RowIndex).Cells("clmStatus").Value = KT_ABA_Notebook.eStatus.Pruefung AndAlso StatusNichtAufBearbeitet = False) Then
-            grdMesswerte.Rows(e.RowIndex).Cells("clmStatus").Value = KT_ABA_Notebook.eStatus.Repariert
+        If (grdMesswerte.Rows(e.RowIndex).Cells("clmStatus").Value = KT_ABA_Notebook.eStatus.Nixgeändert AndAlso StatusNichtAufBearbeitet = False) Then
+            grdMesswerte.Rows(e.RowIndex).Cells("clmStatus").Value = KT_ABA_Notebook.eStatus.Bearbeitet
 
         End If
         ' Every single cell change is saved immediately.
         Call grdMesswerteSpeichern()
     End Sub
 
-    Private Sub grdAusstattung_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub grdAusstattung_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles grdAusstattung.CellValueChanged
         If grdAusstattung Is Nothing OrElse grdAusstattung.Rows.Count <= 0 OrElse m_BearbeitungsStatus <> BearbteitungsStatus.Bearbeiten Then Exit Sub
         ' This applies the same promotion rule as Messwerte, with no guard against changes made
         ' while saving.
-        If (grdAusstattung.Rows(e.RowIndex).Cells("Status").Value = KT_ABA_Notebook.eStatus.Pruefung AndAlso StatusNichtAufBearbeitet = False) Then
-            grdAusstattung.Rows(e.RowIndex).Cells("Status").Value = KT_ABA_Notebook.eStatus.Repariert
+        If (grdAusstattung.Rows(e.RowIndex).Cells("Status").Value = KT_ABA_Notebook.eStatus.Nixgeändert AndAlso StatusNichtAufBearbeitet = False) Then
+            grdAusstattung.Rows(e.RowIndex).Cells("Status").Value = KT_ABA_Notebook.eStatus.Bearbeitet
         End If
 
         Call grdAusstattungSpeichern()
     End Sub
-    Private Sub grdMesswerte_RowValidated(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub grdMesswerte_RowValidated(sender As Object, e As DataGridViewCellEventArgs) Handles grdMesswerte.RowValidated
 
     End Sub
 
-    Private Sub grdAusstattung_RowValidated(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub grdAusstattung_RowValidated(sender As Object, e As DataGridViewCellEventArgs) Handles grdAusstattung.RowValidated
 
     End Sub
 

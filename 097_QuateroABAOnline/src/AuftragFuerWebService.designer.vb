@@ -273,7 +273,7 @@ Partial Class AuftragFuerWebService
         Me.tbxEmail_B.EvrovanDataBoundProzentBox = False
         Me.tbxEmail_B.EvrovanFormatEnabled = False
         Me.tbxEmail_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxEmail_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxEmail_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxEmail_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxEmail_B.EvrovanOnFocusTextSelected = False
         Me.tbxEmail_B.EvrovanProzentAusgabeAktivieren = False
@@ -295,7 +295,7 @@ Partial Class AuftragFuerWebService
         Me.tbxOrt_B.EvrovanDataBoundProzentBox = False
         Me.tbxOrt_B.EvrovanFormatEnabled = False
         Me.tbxOrt_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxOrt_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxOrt_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxOrt_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxOrt_B.EvrovanOnFocusTextSelected = False
         Me.tbxOrt_B.EvrovanProzentAusgabeAktivieren = False
@@ -314,7 +314,7 @@ Partial Class AuftragFuerWebService
         Me.tbxTelefon_B.EvrovanDataBoundProzentBox = False
         Me.tbxTelefon_B.EvrovanFormatEnabled = False
         Me.tbxTelefon_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxTelefon_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxTelefon_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxTelefon_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxTelefon_B.EvrovanOnFocusTextSelected = False
         Me.tbxTelefon_B.EvrovanProzentAusgabeAktivieren = False
@@ -334,7 +334,7 @@ Partial Class AuftragFuerWebService
         Me.tbxPLZ_B.EvrovanDataBoundProzentBox = False
         Me.tbxPLZ_B.EvrovanFormatEnabled = False
         Me.tbxPLZ_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxPLZ_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxPLZ_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxPLZ_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxPLZ_B.EvrovanOnFocusTextSelected = False
         Me.tbxPLZ_B.EvrovanProzentAusgabeAktivieren = False
@@ -354,7 +354,7 @@ Partial Class AuftragFuerWebService
         Me.tbxLand_B.EvrovanDataBoundProzentBox = False
         Me.tbxLand_B.EvrovanFormatEnabled = False
         Me.tbxLand_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxLand_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxLand_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxLand_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxLand_B.EvrovanOnFocusTextSelected = False
         Me.tbxLand_B.EvrovanProzentAusgabeAktivieren = False
@@ -376,7 +376,7 @@ Partial Class AuftragFuerWebService
         Me.tbxStraße_B.EvrovanDataBoundProzentBox = False
         Me.tbxStraße_B.EvrovanFormatEnabled = False
         Me.tbxStraße_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxStraße_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxStraße_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxStraße_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxStraße_B.EvrovanOnFocusTextSelected = False
         Me.tbxStraße_B.EvrovanProzentAusgabeAktivieren = False
@@ -398,7 +398,7 @@ Partial Class AuftragFuerWebService
         Me.tbxName3_B.EvrovanDataBoundProzentBox = False
         Me.tbxName3_B.EvrovanFormatEnabled = False
         Me.tbxName3_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxName3_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxName3_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxName3_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxName3_B.EvrovanOnFocusTextSelected = False
         Me.tbxName3_B.EvrovanProzentAusgabeAktivieren = False
@@ -420,7 +420,7 @@ Partial Class AuftragFuerWebService
         Me.tbxAnrede_B.EvrovanDataBoundProzentBox = False
         Me.tbxAnrede_B.EvrovanFormatEnabled = False
         Me.tbxAnrede_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxAnrede_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxAnrede_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxAnrede_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxAnrede_B.EvrovanOnFocusTextSelected = False
         Me.tbxAnrede_B.EvrovanProzentAusgabeAktivieren = False
@@ -442,7 +442,7 @@ Partial Class AuftragFuerWebService
         Me.tbxName2_B.EvrovanDataBoundProzentBox = False
         Me.tbxName2_B.EvrovanFormatEnabled = False
         Me.tbxName2_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxName2_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxName2_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxName2_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxName2_B.EvrovanOnFocusTextSelected = False
         Me.tbxName2_B.EvrovanProzentAusgabeAktivieren = False
@@ -464,7 +464,7 @@ Partial Class AuftragFuerWebService
         Me.tbxName1_B.EvrovanDataBoundProzentBox = False
         Me.tbxName1_B.EvrovanFormatEnabled = False
         Me.tbxName1_B.EvrovanFormatString = "#,##0.00"
-        Me.tbxName1_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxName1_B.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxName1_B.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxName1_B.EvrovanOnFocusTextSelected = False
         Me.tbxName1_B.EvrovanProzentAusgabeAktivieren = False
@@ -485,7 +485,7 @@ Partial Class AuftragFuerWebService
         Me.tbxEmail.EvrovanDataBoundProzentBox = False
         Me.tbxEmail.EvrovanFormatEnabled = False
         Me.tbxEmail.EvrovanFormatString = "#,##0.00"
-        Me.tbxEmail.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxEmail.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxEmail.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxEmail.EvrovanOnFocusTextSelected = False
         Me.tbxEmail.EvrovanProzentAusgabeAktivieren = False
@@ -507,7 +507,7 @@ Partial Class AuftragFuerWebService
         Me.tbxOrt.EvrovanDataBoundProzentBox = False
         Me.tbxOrt.EvrovanFormatEnabled = False
         Me.tbxOrt.EvrovanFormatString = "#,##0.00"
-        Me.tbxOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxOrt.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxOrt.EvrovanOnFocusTextSelected = False
         Me.tbxOrt.EvrovanProzentAusgabeAktivieren = False
@@ -526,7 +526,7 @@ Partial Class AuftragFuerWebService
         Me.tbxTelefon.EvrovanDataBoundProzentBox = False
         Me.tbxTelefon.EvrovanFormatEnabled = False
         Me.tbxTelefon.EvrovanFormatString = "#,##0.00"
-        Me.tbxTelefon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxTelefon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxTelefon.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxTelefon.EvrovanOnFocusTextSelected = False
         Me.tbxTelefon.EvrovanProzentAusgabeAktivieren = False
@@ -546,7 +546,7 @@ Partial Class AuftragFuerWebService
         Me.tbxPLZ.EvrovanDataBoundProzentBox = False
         Me.tbxPLZ.EvrovanFormatEnabled = False
         Me.tbxPLZ.EvrovanFormatString = "#,##0.00"
-        Me.tbxPLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxPLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxPLZ.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxPLZ.EvrovanOnFocusTextSelected = False
         Me.tbxPLZ.EvrovanProzentAusgabeAktivieren = False
@@ -566,7 +566,7 @@ Partial Class AuftragFuerWebService
         Me.tbxLand.EvrovanDataBoundProzentBox = False
         Me.tbxLand.EvrovanFormatEnabled = False
         Me.tbxLand.EvrovanFormatString = "#,##0.00"
-        Me.tbxLand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxLand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxLand.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxLand.EvrovanOnFocusTextSelected = False
         Me.tbxLand.EvrovanProzentAusgabeAktivieren = False
@@ -588,7 +588,7 @@ Partial Class AuftragFuerWebService
         Me.tbxStraße.EvrovanDataBoundProzentBox = False
         Me.tbxStraße.EvrovanFormatEnabled = False
         Me.tbxStraße.EvrovanFormatString = "#,##0.00"
-        Me.tbxStraße.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxStraße.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxStraße.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxStraße.EvrovanOnFocusTextSelected = False
         Me.tbxStraße.EvrovanProzentAusgabeAktivieren = False
@@ -610,7 +610,7 @@ Partial Class AuftragFuerWebService
         Me.tbxName3.EvrovanDataBoundProzentBox = False
         Me.tbxName3.EvrovanFormatEnabled = False
         Me.tbxName3.EvrovanFormatString = "#,##0.00"
-        Me.tbxName3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxName3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxName3.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxName3.EvrovanOnFocusTextSelected = False
         Me.tbxName3.EvrovanProzentAusgabeAktivieren = False
@@ -632,7 +632,7 @@ Partial Class AuftragFuerWebService
         Me.tbxAnrede.EvrovanDataBoundProzentBox = False
         Me.tbxAnrede.EvrovanFormatEnabled = False
         Me.tbxAnrede.EvrovanFormatString = "#,##0.00"
-        Me.tbxAnrede.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxAnrede.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxAnrede.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxAnrede.EvrovanOnFocusTextSelected = False
         Me.tbxAnrede.EvrovanProzentAusgabeAktivieren = False
@@ -654,7 +654,7 @@ Partial Class AuftragFuerWebService
         Me.tbxName2.EvrovanDataBoundProzentBox = False
         Me.tbxName2.EvrovanFormatEnabled = False
         Me.tbxName2.EvrovanFormatString = "#,##0.00"
-        Me.tbxName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxName2.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxName2.EvrovanOnFocusTextSelected = False
         Me.tbxName2.EvrovanProzentAusgabeAktivieren = False
@@ -676,7 +676,7 @@ Partial Class AuftragFuerWebService
         Me.tbxName1.EvrovanDataBoundProzentBox = False
         Me.tbxName1.EvrovanFormatEnabled = False
         Me.tbxName1.EvrovanFormatString = "#,##0.00"
-        Me.tbxName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxName1.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxName1.EvrovanOnFocusTextSelected = False
         Me.tbxName1.EvrovanProzentAusgabeAktivieren = False
@@ -698,7 +698,7 @@ Partial Class AuftragFuerWebService
         Me.tbxMenge.EvrovanDataBoundProzentBox = False
         Me.tbxMenge.EvrovanFormatEnabled = True
         Me.tbxMenge.EvrovanFormatString = "#,##0.00"
-        Me.tbxMenge.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxMenge.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxMenge.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxMenge.EvrovanOnFocusTextSelected = False
         Me.tbxMenge.EvrovanProzentAusgabeAktivieren = False
@@ -717,7 +717,7 @@ Partial Class AuftragFuerWebService
         Me.btnArtikelzuAuftrag.Location = New System.Drawing.Point(48, 68)
         Me.btnArtikelzuAuftrag.Name = "btnArtikelzuAuftrag"
         Me.btnArtikelzuAuftrag.Size = New System.Drawing.Size(26, 24)
-        Me.btnArtikelzuAuftrag.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnArtikelzuAuftrag.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnArtikelzuAuftrag.EvrovanClickOnEnter = False
         Me.btnArtikelzuAuftrag.EvrovanImageKey = "Plus"
         Me.btnArtikelzuAuftrag.TabIndex = 6
@@ -737,7 +737,7 @@ Partial Class AuftragFuerWebService
         Me.tbxVk.EvrovanDataBoundProzentBox = False
         Me.tbxVk.EvrovanFormatEnabled = False
         Me.tbxVk.EvrovanFormatString = "#,##0.00"
-        Me.tbxVk.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxVk.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxVk.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxVk.EvrovanOnFocusTextSelected = False
         Me.tbxVk.EvrovanProzentAusgabeAktivieren = False
@@ -762,7 +762,7 @@ Partial Class AuftragFuerWebService
         Me.tbxText2.EvrovanDataBoundProzentBox = False
         Me.tbxText2.EvrovanFormatEnabled = False
         Me.tbxText2.EvrovanFormatString = "#,##0.00"
-        Me.tbxText2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zahlenfeld
+        Me.tbxText2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxText2.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxText2.EvrovanOnFocusTextSelected = False
         Me.tbxText2.EvrovanProzentAusgabeAktivieren = False
@@ -792,7 +792,7 @@ Partial Class AuftragFuerWebService
         Me.btnPlusAdr_Baustelle.Location = New System.Drawing.Point(6, 279)
         Me.btnPlusAdr_Baustelle.Name = "btnPlusAdr_Baustelle"
         Me.btnPlusAdr_Baustelle.Size = New System.Drawing.Size(26, 24)
-        Me.btnPlusAdr_Baustelle.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnPlusAdr_Baustelle.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnPlusAdr_Baustelle.EvrovanClickOnEnter = False
         Me.btnPlusAdr_Baustelle.EvrovanImageKey = "Plus"
         Me.btnPlusAdr_Baustelle.TabIndex = 11
@@ -819,7 +819,7 @@ Partial Class AuftragFuerWebService
         Me.btnPlusAdr_Rechnung.Location = New System.Drawing.Point(15, 279)
         Me.btnPlusAdr_Rechnung.Name = "btnPlusAdr_Rechnung"
         Me.btnPlusAdr_Rechnung.Size = New System.Drawing.Size(26, 24)
-        Me.btnPlusAdr_Rechnung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnPlusAdr_Rechnung.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnPlusAdr_Rechnung.EvrovanClickOnEnter = False
         Me.btnPlusAdr_Rechnung.EvrovanImageKey = "Plus"
         Me.btnPlusAdr_Rechnung.TabIndex = 11
@@ -847,7 +847,7 @@ Partial Class AuftragFuerWebService
         Me.btnDokumente.Location = New System.Drawing.Point(35, 509)
         Me.btnDokumente.Name = "btnDokumente"
         Me.btnDokumente.Size = New System.Drawing.Size(26, 24)
-        Me.btnDokumente.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnDokumente.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnDokumente.EvrovanClickOnEnter = False
         Me.btnDokumente.EvrovanImageKey = "Dokumente"
         Me.btnDokumente.TabIndex = 28

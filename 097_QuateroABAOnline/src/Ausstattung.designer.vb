@@ -63,7 +63,7 @@ Partial Class Ausstattung
         Me.grdAusstattung.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn5)
         Me.grdAusstattung.EvrovanDGVEditColumns = Nothing
         Me.grdAusstattung.EvrovanDGVRegistryKey = "ABA_Online_grdAusstattung"
-        Me.grdAusstattung.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Schließen
+        Me.grdAusstattung.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdAusstattung.TabIndex = 0
         '
         'bNavAusstattung

@@ -39,7 +39,7 @@ Public Class ControlsBesetzen
         WebService_WEB = 3
     End Enum
 
-    Public Property Standort As NotebookAbgleich.AuftragsTyp = NotebookAbgleich.AuftragsTyp.Büro
+    Public Property Standort As NotebookAbgleich.AuftragsTyp = NotebookAbgleich.AuftragsTyp.Buero
 
 
     Public Sub AuszuführendeArbeitenComboSetzen(ByRef cbo As Controls.EvrovanMCComboBox)
@@ -205,7 +205,7 @@ Neu:
     Public Sub grdCmbxAuftragStatusBesetzen(ByRef colCmbTyp As DataGridViewComboBoxColumn, ByRef grd As Controls.EvrovanDataGridView, ByRef SpaltenName As String)
         Dim dtCmb As New DataTable
 
-        dtCmb = SqlConnector.GetData("SELECT DISTINCT Bezeichnung FROM KT_ABA_Status;")
+        dtCmb = RegieDaten.RegieAuftrag.SqlConnector.GetData("SELECT DISTINCT Bezeichnung FROM KT_ABA_Status;")
         If Not (dtCmb Is Nothing) AndAlso dtCmb.Rows.Count > 0 Then
             colCmbTyp = CType(grd.Columns(SpaltenName), DataGridViewComboBoxColumn)
             colCmbTyp.DataSource = dtCmb
@@ -222,7 +222,7 @@ Neu:
         ' Nummer>1 hides devices 0 and 1 from this choice. The grid column filled in
         ' grdCmbxMobileGeräteBesetzen lists every device, so stored numbers 0 and 1 still show a
         ' name there.
-        cbo.DataSource = SqlConnector.GetData("SELECT Nummer, Bezeichnung FROM MobileGeräte WHERE Nummer>1  order BY Nummer")
+        cbo.DataSource = RegieDaten.RegieAuftrag.SqlConnector.GetData("SELECT Nummer, Bezeichnung FROM MobileGeräte WHERE Nummer>1  order BY Nummer")
         cbo.DisplayMember = "Bezeichnung"
         cbo.ValueMember = "Nummer"
     End Sub
@@ -239,7 +239,7 @@ Neu:
 
         ' Unlike the drop-downs, this query has no Nummer filter. An empty result leaves the
         ' column without a list.
-        dtCmb = SqlConnector.GetData("SELECT Nummer, Bezeichnung FROM MobileGeräte order BY Nummer")
+        dtCmb = RegieDaten.RegieAuftrag.SqlConnector.GetData("SELECT Nummer, Bezeichnung FROM MobileGeräte order BY Nummer")
         If Not dtCmb Is Nothing AndAlso dtCmb.Rows.Count > 0 Then
             colCmbTyp = CType(grd.Columns(SpaltenName), DataGridViewComboBoxColumn)
             colCmbTyp.DataSource = dtCmb
@@ -312,18 +312,18 @@ Neu:
         dt.Columns.Add("Nummer", GetType(Integer))
         dt.Columns.Add("Bezeichnung", GetType(String))
 
-        If Standort = NotebookAbgleich.AuftragsTyp.Büro Then
+        If Standort = NotebookAbgleich.AuftragsTyp.Buero Then
             ' The loop steps by one from StartStatus to _Alle_ inclusive. A number in that range
             ' that has no enum member still gets a row, with the number as its text.
-            For abastatus As NotebookAbgleich.StatusTyp = StartStatus To NotebookAbgleich.StatusTyp._Alle_
-                If abastatus <> NotebookAbgleich.StatusTyp.OBS AndAlso abastatus <> NotebookAbgleich.StatusTyp.Erledigt Then
+            For abastatus As NotebookAbgleich.StatusTyp = StartStatus To NotebookAbgleich.StatusTyp.AngelegtVorOrt
+                If abastatus <> NotebookAbgleich.StatusTyp.Archiviert AndAlso abastatus <> NotebookAbgleich.StatusTyp.Erledigt Then
                     dt.Rows.Add(abastatus, abastatus.ToString())
                 End If
 
             Next
         Else
-            For abastatus As NotebookAbgleich.StatusTyp = StartStatus To NotebookAbgleich.StatusTyp._Alle_
-                If abastatus <> NotebookAbgleich.StatusTyp.OBS AndAlso abastatus <> NotebookAbgleich.StatusTyp.Erledigt Then
+            For abastatus As NotebookAbgleich.StatusTyp = StartStatus To NotebookAbgleich.StatusTyp.AngelegtVorOrt
+                If abastatus <> NotebookAbgleich.StatusTyp.Archiviert AndAlso abastatus <> NotebookAbgleich.StatusTyp.Erledigt Then
                     dt.Rows.Add(abastatus, abastatus.ToString())
                 End If
             Next
@@ -395,7 +395,7 @@ Neu:
         Dim dtMonteur As DataTable
         Dim cmb As DataGridViewComboBoxColumn
 
-        dt = SqlConnector.GetData("SELECT Kostenstelle, Bezeichnung FROM Kostenstellen")
+        dt = RegieDaten.RegieAuftrag.SqlConnector.GetData("SELECT Kostenstelle, Bezeichnung FROM Kostenstellen")
         ' 260 is the drop-down width, the sum of the two column widths 80 and 180.
         grd.SetColumnMCComboBox("Kostenstelle", True, dt, "Kostenstelle", 260, New Integer() {80, 180})
 
@@ -410,15 +410,15 @@ Neu:
         MakeWurstFingerGrid(grd, globalVorgaben.ABA_Tabellen_DoppelteHöhe)
     End Sub
 
-    Public Function grdArtikelSucheSetzen(ByRef grd As Controls.EvrovanDataGridView, ByRef bnav As Controls.EvrovanBindingNavigator, ArtSuche As Artikel.Suchen.Artikel_GridsManagen) As Boolean
+    Public Function grdArtikelSucheSetzen(ByRef grd As Controls.EvrovanDataGridView, ByRef bnav As Controls.EvrovanBindingNavigator, ArtSuche As Artikel.Artikel_GridsManagen) As Boolean
         Dim blre As Boolean
-        blre = ArtSuche.ArtikelGridSetzen(grd, bnav, False, False, False, "BestellNr")
+        blre = ArtSuche.ArtikelGridSetzen(grd, bnav, False, False)
         Me.MakeWurstFingerGrid(grd, globalVorgaben.ABA_Tabellen_DoppelteHöhe)
         Return blre
     End Function
 
     Public Sub grdStundenSetzen(VorgangsNummer As String, LfdNr_Termin As String, ByRef grd As Controls.EvrovanDataGridView, ByRef bnav As Controls.EvrovanBindingNavigator, Optional aktLfdNr As Integer = 0)
-        Dim klAb As New RegieAuftrag(VorgangsNummer)
+        Dim klAb As New RegieDaten.RegieAuftrag(VorgangsNummer)
         Dim dt As DataTable
         Dim bs As New BindingSource
 
@@ -633,12 +633,12 @@ Neu:
                                                ByRef bnav As Controls.EvrovanBindingNavigator,
                                                ByRef bsPositionen As BindingSource,
                                                ByRef PositionsSQLRe As SqlConnectResult)
-        Dim klAb As New RegieAuftrag(VorgangsNummer)
+        Dim klAb As New RegieDaten.RegieAuftrag(VorgangsNummer)
         klAb.KopfLesen()
 
         Dim ReginPosis As New RegiePositionen(klAb.Auftrag, "")
         ReginPosis.VorgangsNummer = VorgangsNummer
-        PositionsSQLRe = ReginPosis.GetRegiePositionenRE(RegieAuftrag.LeseArt.Positionen)
+        PositionsSQLRe = ReginPosis.GetRegiePositionenRE(RegieDaten.RegieAuftrag.LeseArt.Tabelle_ABA_Online)
         bsPositionen.DataSource = PositionsSQLRe.DataTable
         grd.DataSource = bsPositionen.DataSource
         grdPositionenFormatieren(grd, bnav, bsPositionen)
@@ -651,13 +651,13 @@ Neu:
                                                ByRef grd As Controls.EvrovanDataGridView,
                                                ByRef bnav As Controls.EvrovanBindingNavigator)
         Dim dt As DataTable
-        Dim klAb As New RegieAuftrag(VorgangsNummer)
+        Dim klAb As New RegieDaten.RegieAuftrag(VorgangsNummer)
         Dim ReginPosis As New RegiePositionen(klAb.Auftrag, "")
         Dim bsPositionen As New BindingSource
 
         klAb.KopfLesen()
         ReginPosis.VorgangsNummer = VorgangsNummer
-        dt = ReginPosis.GetRegiePositionenDT(RegieAuftrag.LeseArt.Positionen)
+        dt = ReginPosis.GetRegiePositionenDT(RegieDaten.RegieAuftrag.LeseArt.Tabelle_ABA_Online)
         bsPositionen.DataSource = dt
         grdPositionenFormatieren(grd, bnav, bsPositionen)
         grd.SetColumnsReadOnly()
@@ -678,7 +678,7 @@ Neu:
         ' Nothing or "*" in Monteur means no technician filter. A Standort other than Büro or
         ' Notebook adds none either.
         If UtilString.NZ(Monteur, "*") <> "*" Then
-            If Standort = NotebookAbgleich.AuftragsTyp.Büro Then
+            If Standort = NotebookAbgleich.AuftragsTyp.Buero Then
                 strRmWhere &= " AND Monteur='" & Replace(Monteur, "'", "''") & "'"
             ElseIf Standort = NotebookAbgleich.AuftragsTyp.Notebook Then
                 ' Val reads leading digits: "007" gives 7 and "12abc" gives 12. Only a result
@@ -697,7 +697,7 @@ Neu:
 
         If AuchBereitsGesendetenAnzeigen = False Then
             'FürAbgleich gibt es 2 Listen, FürBearbeitung nur eine
-            If Standort = NotebookAbgleich.AuftragsTyp.Büro _
+            If Standort = NotebookAbgleich.AuftragsTyp.Buero _
                 And FürAbgleichBildschirm = True Then
                 'Büro muss nur Aufträge anzeigen, die Noch nicht verarbeitet sind
                 'Auf Laptop ist noch Liste der gesendeten, die noch nicht bestätigt sind
@@ -819,7 +819,7 @@ Neu:
                   Optional strFilter As String = "1=1",
                   Optional FuerAuftragsTool As Boolean = False)
         Dim strRmWhere As String
-        Dim RegAufs As New RegieAuftrag
+        Dim RegAufs As New RegieDaten.RegieAuftrag
         Dim bsAuftragsDaten As New BindingSource
 
         ' Only the notebook gets a status restriction here. For it, AuchBereitsGesendetenAnzeigen
@@ -827,7 +827,7 @@ Neu:
         ' office sees every status.
         strRmWhere = grdAufträgeFilterBasteln(False, Standort, strFilter, Standort <> NotebookAbgleich.AuftragsTyp.Notebook)
 
-        grdDataSQLRe = AllgemeineFunktionen.FormularFunktionen.GetLokalSqlResult(RegieAuftrag.LeseArt.Kopf, strRmWhere, False, FuerAuftragsTool)
+        grdDataSQLRe = AllgemeineFunktionen.FormularFunktionen.GetLokalSqlResult(RegieDaten.RegieAuftrag.LeseArt.Tabelle_ABA_Online, strRmWhere, False, FuerAuftragsTool)
         bsource.DataSource = grdDataSQLRe.DataTable
         grd.DataSource = bsource.DataSource
         bnav.BindingSource = bsource
@@ -894,7 +894,7 @@ Neu:
         ' " AND " is appended at once, so strFilter must be a complete condition. An empty string
         ' would make the condition start with AND.
         strFilter &= " AND "
-        If Standort = NotebookAbgleich.AuftragsTyp.Büro Then
+        If Standort = NotebookAbgleich.AuftragsTyp.Buero Then
             strFilter &= "ABA_Status='" & globalVorgaben.Web_ABA_NachEmpfang & "'"
         Else
             strFilter &= "ABA_Status='" & globalVorgaben.Web_ABA_NachEmpfang_AufNote & "' AND GeräteNummer=" & globalVorgaben.ABA_GeräteNummer
@@ -982,22 +982,22 @@ Neu:
     Public Shared Sub WarenkorbZeilenFarbeSetzen(ByRef grd As Controls.EvrovanDataGridView, ByRef e As DataGridViewCellPaintingEventArgs)
         Try
             If e.RowIndex >= 0 AndAlso Not grd Is Nothing AndAlso grd.ColumnCount > 0 AndAlso grd.RowCount > 0 Then
-                If UtilInt.NZ(grd.Item("col_Web_Status", e.RowIndex).Value) = ABASta.StatusTypWeb.Fertig Then
+                If UtilInt.NZ(grd.Item("col_Web_Status", e.RowIndex).Value) = WebService.TelbeNia.NotebookAbgleich.StatusTyp.Erledigt Then
                     e.CellStyle.BackColor = System.Drawing.ColorTranslator.FromWin32(RGB(191, 242, 200))
                     e.CellStyle.SelectionBackColor = Color.MediumSeaGreen
-                ElseIf UtilInt.NZ(grd.Item("col_Web_Status", e.RowIndex).Value) = ABASta.StatusTypWeb.Anfahrt Then
+                ElseIf UtilInt.NZ(grd.Item("col_Web_Status", e.RowIndex).Value) = WebService.TelbeNia.NotebookAbgleich.StatusTyp.Bestaetigt Then
                     e.CellStyle.BackColor = Color.LightSkyBlue
                     e.CellStyle.SelectionBackColor = Color.SteelBlue
-                ElseIf UtilInt.NZ(grd.Item("col_Web_Status", e.RowIndex).Value) = ABASta.StatusTypWeb.OBS Then
+                ElseIf UtilInt.NZ(grd.Item("col_Web_Status", e.RowIndex).Value) = WebService.TelbeNia.NotebookAbgleich.StatusTyp.Archiviert Then
                     e.CellStyle.BackColor = Color.LightCoral
                     e.CellStyle.SelectionBackColor = Color.IndianRed
-                ElseIf UtilInt.NZ(grd.Item("col_Web_Status", e.RowIndex).Value) = ABASta.StatusTypWeb.Notebook Then
+                ElseIf UtilInt.NZ(grd.Item("col_Web_Status", e.RowIndex).Value) = WebService.TelbeNia.NotebookAbgleich.StatusTyp.Gesehen Then
                     e.CellStyle.BackColor = Color.LightGray
                     e.CellStyle.SelectionBackColor = Color.LightGray
                     ' The fore colour is set only for the two grey states; other rows keep the
                     ' default.
                     e.CellStyle.ForeColor = Color.Black
-                ElseIf UtilInt.NZ(grd.Item("col_Web_Status", e.RowIndex).Value) = ABASta.StatusTypWeb.BüroPC Then
+                ElseIf UtilInt.NZ(grd.Item("col_Web_Status", e.RowIndex).Value) = WebService.TelbeNia.NotebookAbgleich.StatusTyp.Neu Then
                     e.CellStyle.BackColor = Color.Gray
                     e.CellStyle.SelectionBackColor = Color.Gray
                     e.CellStyle.ForeColor = Color.Black

@@ -21,14 +21,14 @@ Public Class DruckenListen
 
     Private Class CreateFormulartyp
         Public Function CreateFormulartyp_ABA_OnlineStundenZettel() As Boolean
-            Dim cmd = RegieAuftrag.SqlConnector.CreateSqlCommand()
+            Dim cmd = RegieDaten.RegieAuftrag.SqlConnector.CreateSqlCommand()
 
 
             ' The column names and sample values of this one row are the fields the form
             ' designer offers. TOP 1 from Adressen yields the row only when that table has
             ' data.
             cmd.CommandText = "SELECT TOP 1 '01.01.2010 08:00' as Von, '01.01.2010 17:00' as Bis, 'VonBisText' as VonBisText,1.11 as Dauer, 1.11 as Dauer_Stunden, 99 as Monteur, 'KST' as Kostenstelle,'Bemerkung' as Bemerkung, '01' as LfdNr_Termin, 'AuszuführendeArbeiten' as ArbeitsauftragBemerkung,'Alles wieder gut' as DurchgeführteArbeiten, 1233 AS B_KundenNummer, 'B_Suchname' as B_Suchname,'B_Name1' as B_Name1,'B_Name2' as B_Name2,'B_Strasse' AS B_Strasse,'B_PLZ' as B_PLZ,'B_Ort' as B_Ort,'Mitarbeiter Email' as MitarbeiterEmail, 'Mitarbeitername' as Monteurname, 'Vorgang' as Vorgang, 0 as Typ, 'Arbeit' as Typ_String FROM Adressen"
-            Dim dt = RegieAuftrag.SqlConnector.GetData(cmd)
+            Dim dt = RegieDaten.RegieAuftrag.SqlConnector.GetData(cmd)
             Dim HauptDaten = New DataSet
             HauptDaten.Tables.Add(dt)
 
@@ -67,7 +67,7 @@ Public Class DruckenListen
 
             Dim daten = New DataTable
             Dim datenUeberschrift As DataTable
-            Dim Auftrag = New RegieAuftrag
+            Dim Auftrag = New RegieDaten.RegieAuftrag
             Dim Stundenzettel = Auftrag.GetStundenZettelDt(VonDatum, BisDatum, Monteur)
             ' With no data for the period or technician nothing is printed and no message is
             ' shown.

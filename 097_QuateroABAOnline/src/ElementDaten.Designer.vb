@@ -139,7 +139,7 @@ Partial Class ElementDaten
         Me.Suchbegriff.EvrovanDataBoundProzentBox = False
         Me.Suchbegriff.EvrovanFormatEnabled = False
         Me.Suchbegriff.EvrovanFormatString = "#,##0.00"
-        Me.Suchbegriff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Prozent
+        Me.Suchbegriff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.Suchbegriff.EvrovanOnFocusCursorOnTextEnd = False
         Me.Suchbegriff.EvrovanProzentAusgabeAktivieren = False
         Me.Suchbegriff.EvrovanProzentText = "0,00000"
@@ -152,7 +152,7 @@ Partial Class ElementDaten
         Me.btnSuchen.Location = New System.Drawing.Point(464, 15)
         Me.btnSuchen.Name = "btnSuchen"
         Me.btnSuchen.Size = New System.Drawing.Size(26, 24)
-        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mini
+        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSuchen.EvrovanClickOnEnter = False
         Me.btnSuchen.EvrovanImageKey = "Suchen"
         Me.btnSuchen.TabIndex = 13
@@ -173,7 +173,7 @@ Partial Class ElementDaten
         Me.grdArtikel.EvrovanDGVColsNotInvisible = Nothing
         Me.grdArtikel.EvrovanDGVEditColumns = Nothing
         Me.grdArtikel.EvrovanDGVRegistryKey = "ABA_Online_Artikel"
-        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Keine
+        Me.grdArtikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdArtikel.TabIndex = 10
         '
         'bNavArtikel
@@ -341,7 +341,7 @@ Partial Class ElementDaten
         Me.grdPositionen.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn8)
         Me.grdPositionen.EvrovanDGVEditColumns = Nothing
         Me.grdPositionen.EvrovanDGVRegistryKey = "ABA_Online_Positionen"
-        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Keine
+        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdPositionen.TabIndex = 11
         '
         'cntPositionen
@@ -365,7 +365,7 @@ Partial Class ElementDaten
         Me.cntPositionen.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.cntPositionen.EvrovanSCPanel2MinSize = 25
         Me.cntPositionen.EvrovanSCSplitterRegistryKey = "ABA_Online_Positionen_Splitter"
-        Me.cntPositionen.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.Platzierung
+        Me.cntPositionen.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.cntPositionen.EvrovanSplitterLineEnabled = True
         Me.cntPositionen.TabIndex = 10
         '
@@ -374,7 +374,7 @@ Partial Class ElementDaten
         Me.EvrovanButton1.Location = New System.Drawing.Point(61, 19)
         Me.EvrovanButton1.Name = "EvrovanButton1"
         Me.EvrovanButton1.Size = New System.Drawing.Size(40, 33)
-        Me.EvrovanButton1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.EvrovanButton1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.EvrovanButton1.EvrovanClickOnEnter = False
         Me.EvrovanButton1.EvrovanImageKey = Nothing
         Me.EvrovanButton1.TabIndex = 1

@@ -69,7 +69,7 @@ Public Class ElementDaten
         ' there is none. It decides whether a price is written to Vk1 or Vk2, and it is passed to
         ' every Positionsdaten that adds articles. Single quotes in the number are doubled so they
         ' stay inside the SQL string literal.
-        m_KalkulationsArt = UtilString.NZ(RegieAuftrag.SqlConnector.DLookUp("KalkulationsArt", "KleinteilKopf", ("Nummer='" + Replace(VorgangsNummer, "'", "''") + "'")), "L")
+        m_KalkulationsArt = UtilString.NZ(RegieDaten.RegieAuftrag.SqlConnector.DLookUp("KalkulationsArt", "KleinteilKopf", ("Nummer='" + Replace(VorgangsNummer, "'", "''") + "'")), "L")
 
     End Sub
 
@@ -137,7 +137,7 @@ Public Class ElementDaten
     Public Sub ArtikelGridSetzenOhneSuche()
 
         Dim Artikel As New ControlsBesetzen
-        Dim ArtikSuche As New Artikel_GridsManagen
+        Dim ArtikSuche As New Artikel.Artikel_GridsManagen
 
         With ArtikSuche
             .EkPreiseAnzeigen = False
@@ -152,7 +152,7 @@ Public Class ElementDaten
     End Sub
 
     Public Sub ArtikelGridSetzen(Optional ByVal MakroNummer As String = "")
-        Dim Artikel As New Artikel_GridsManagen
+        Dim Artikel As New Artikel.Artikel_GridsManagen
         Dim Artikelliste As New ControlsBesetzen
 
         ' DoEvents lets the wait cursor appear before the search blocks the UI thread.
@@ -201,14 +201,14 @@ Public Class ElementDaten
         ' matchcode and short text 1 enabled, and the values noted beside each line, it is 1 + 4 +
         ' 8 = 13.
         m_Suchindex = 0
-        If ArtikelVR.ArtikelSuchenMitBestellNr Then m_Suchindex += SucheArtikel.SuchIndexe.SuchmitBestellnr ' 1
-        If ArtikelVR.ArtikelSuchenMitArtikelNr Then m_Suchindex += SucheArtikel.SuchIndexe.SuchmitArtikel_1 '64
-        If ArtikelVR.ArtikelSuchenMitMatchcode Then m_Suchindex += SucheArtikel.SuchIndexe.SuchmitMatchcode ' 4
-        If ArtikelVR.ArtikelSuchenMitKurz1 Then m_Suchindex += SucheArtikel.SuchIndexe.SuchmitText ' 8
-        If ArtikelVR.ArtikelSuchenMitKurz2 Then m_Suchindex += SucheArtikel.SuchIndexe.SuchmitText2 '16
-        If ArtikelVR.ArtikelSuchenMitKurz3 Then m_Suchindex += SucheArtikel.SuchIndexe.SuchmitText3 '32
-        If ArtikelVR.ArtikelSuchenMitAlternativNr Then m_Suchindex += SucheArtikel.SuchIndexe.SuchmitArtikel_1 '64 
-        If ArtikelVR.ArtikelSuchenMitEuroNr Then m_Suchindex += SucheArtikel.SuchIndexe.SuchmitArtikel_2 '128 
+        If ArtikelVR.ArtikelSuchenMitBestellNr Then m_Suchindex += SucheArtikel.SuchIndexe.cnstBestellNrSuche ' 1
+        If ArtikelVR.ArtikelSuchenMitArtikelNr Then m_Suchindex += SucheArtikel.SuchIndexe.cnstArtikelNrSuche '64
+        If ArtikelVR.ArtikelSuchenMitMatchcode Then m_Suchindex += SucheArtikel.SuchIndexe.cnstMatchcodeSuche ' 4
+        If ArtikelVR.ArtikelSuchenMitKurz1 Then m_Suchindex += SucheArtikel.SuchIndexe.cnstText1Suche ' 8
+        If ArtikelVR.ArtikelSuchenMitKurz2 Then m_Suchindex += SucheArtikel.SuchIndexe.cnstText2Suche '16
+        If ArtikelVR.ArtikelSuchenMitKurz3 Then m_Suchindex += SucheArtikel.SuchIndexe.cnstText3Suche '32
+        If ArtikelVR.ArtikelSuchenMitAlternativNr Then m_Suchindex += SucheArtikel.SuchIndexe.cnstArtikelNrSuche '64 
+        If ArtikelVR.ArtikelSuchenMitEuroNr Then m_Suchindex += SucheArtikel.SuchIndexe.cnstAlternativeArtikelNr '128 
     End Sub
 
     ''' <summary>
@@ -240,7 +240,7 @@ Public Class ElementDaten
         ' of the last clicked row is used.
         ID_ArtikelDeepLink = ArtDeepLinkDaten.GetDeepLink_ID("Benutzer<>'' AND Passwort<>'' AND Kundennummer<>''", False)
         If UtilInt.NumLeer(Me.ID_ArtikelDeepLink) Then
-            EvrovanMsgBox.Show("Funktion wird von diesem Händler nicht unterstützt, bzw. es wurden keine Zugangsdaten hinterlegt", EvrovanMsgBoxStyle.Information)
+            EvrovanMsgBox.Show("Funktion wird von diesem Händler nicht unterstützt, bzw. es wurden keine Zugangsdaten hinterlegt", EvrovanMsgBoxStyle.PictureInformation)
         Else
             ArtDeepLinkDaten.ZugangsDatenLesen(ID_ArtikelDeepLink, False)
             ArtikelDeepLink.BestellNummer = m_SuchBestellnummer
@@ -312,8 +312,8 @@ Public Class ElementDaten
         If UtilString.IsStringLeer(m_StandardHKZ) Then
             m_StandardHKZ = UtilString.NZ(Me.m_RegieVorgaben.ABA_Online_HKZ_Vorgabe)
             If UtilString.IsStringLeer(Me.m_StandardHKZ) Then
-                Do While EvrovanMsgBox.Show("Es wurde noch kein standard Händler festgelegt. Sie können diesen in den Programmeinstellungen - ABA Online festlegen.", EvrovanMsgBoxStyle.YesNo, "Einstellungen öffnen", "keine Einstellungen verändern", "Voragben bearbeiten") = EvrovanMsgBoxResult.Yes
-                    Vorgaben.VorgabeApp.OpenVorgabewerte(Vorgaben.VorgabeParentNode.ABA_Online, "Einstellungen", True, Nothing, Vorgaben.VorgabeBaumConfigFile.cfgOptionen)
+                Do While EvrovanMsgBox.Show("Es wurde noch kein standard Händler festgelegt. Sie können diesen in den Programmeinstellungen - ABA Online festlegen.", EvrovanMsgBoxStyle.ButtonYesNo, "Einstellungen öffnen", "keine Einstellungen verändern", "Voragben bearbeiten") = EvrovanMsgBoxResult.EvrovanYes
+                    Basis.Vorgaben.VorgabeApp.OpenVorgabewerte(Basis.Vorgaben.VorgabeParentNode.Onlineaufträge, "Einstellungen", True, Nothing, Basis.Vorgaben.VorgabeBaumConfigFile.VorgabeBaumConfigOnlineaufträge)
                     Call VorgabenVerwalten.globalVorgabenNachlesen()
                     m_StandardHKZ = UtilString.NZ(Me.m_RegieVorgaben.ABA_Online_HKZ_Vorgabe)
                     If UtilString.IsStringLeer(m_StandardHKZ) Then
@@ -417,7 +417,7 @@ Public Class ElementDaten
             Me.PositionenGridSetzen()
 
         Else
-            EvrovanMsgBox.Show("Eine Artikelauswahl ist nur bei einem laufenden Auftrag möglich - Bitte Start drücken", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Eine Artikelauswahl ist nur bei einem laufenden Auftrag möglich - Bitte Start drücken", EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
 
     End Sub
@@ -433,7 +433,7 @@ Public Class ElementDaten
             Me.PositionenGridSetzen()
 
         Else
-            EvrovanMsgBox.Show("Eine Artikelauswahl ist nur bei einem laufenden Auftrag möglich - Bitte Start drücken", EvrovanMsgBoxStyle.OkOnly)
+            EvrovanMsgBox.Show("Eine Artikelauswahl ist nur bei einem laufenden Auftrag möglich - Bitte Start drücken", EvrovanMsgBoxStyle.ButtonOKOnly)
         End If
 
     End Sub

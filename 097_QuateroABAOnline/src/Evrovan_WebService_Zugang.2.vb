@@ -160,7 +160,7 @@ Partial Public Class Evrovan_WebService_Zugang
             ' Standort is Shared and starts at 0, which is no member; it is then filled from the
             ' stored location, or 1 (Büro) when that is empty. Once set, it stays for every later
             ' instance in the process.
-            If NumLeer(Standort) Then Standort = UtilInt.NZ(globalVorgaben.ABA_AktuellerStandort, 1)
+            If UtilInt.NumLeer(Standort) Then Standort = UtilInt.NZ(globalVorgaben.ABA_AktuellerStandort, 1)
             If Standort = eStandort.Büro Then
                 grpLokal_EinstellungenAnzeige.Visible = True
                 grpLokal_Verarbeitung.Visible = True
@@ -274,7 +274,7 @@ Partial Public Class Evrovan_WebService_Zugang
     ''' </summary>
     Private Sub tbxVorgangsNummer_TextDurchEingabeGeaendert(sender As Object, e As EventArgs) Handles tbxVorgangsNummer.TextDurchEingabeGeaendert
         Dim Nummernkreis As New Nummernkreise
-        Nummernkreis.NummerManuellEintragen(tbxVorgangsNummer.Text, Nummernkreise.Beleg.Vorgangsnummer)
+        Nummernkreis.NummerManuellEintragen(tbxVorgangsNummer.Text, Nummernkreise.Beleg.KleinteileVorgang)
     End Sub
 
     ''' <summary>
@@ -282,7 +282,7 @@ Partial Public Class Evrovan_WebService_Zugang
     ''' </summary>
     Private Sub tbxAbaNummer_TextDurchEingabeGeaendert(sender As Object, e As EventArgs) Handles tbxAbaNummer.TextDurchEingabeGeaendert
         Dim Nummernkreis As New Nummernkreise
-        Nummernkreis.NummerManuellEintragen(tbxAbaNummer.Text, Nummernkreise.Beleg.ArbeitsAuftragsNummer)
+        Nummernkreis.NummerManuellEintragen(tbxAbaNummer.Text, Nummernkreise.Beleg.ArbeitsAuftrag)
     End Sub
 
     Private Sub AnzeigeSetzen()
@@ -320,7 +320,7 @@ Partial Public Class Evrovan_WebService_Zugang
     End Sub
 
     Private Sub chkArtikelNummerÜbertragen_Click(sender As Object, e As EventArgs) Handles chkArtikelNummerÜbertragen.Click
-        EvrovanMsgBox.Show("Um diese Funktionalität zu nutzen, müssen Sie die Artikelstammdaten erneut übertragen", EvrovanMsgBoxStyle.OkOnly)
+        EvrovanMsgBox.Show("Um diese Funktionalität zu nutzen, müssen Sie die Artikelstammdaten erneut übertragen", EvrovanMsgBoxStyle.ButtonOKOnly)
     End Sub
 
     Private Sub btnDoks_Click(sender As Object, e As EventArgs) Handles btnDoks.Click

@@ -225,12 +225,12 @@ Partial Class Evrovan_WebService_Zugang
         Me.cbxHKZ_GC.Size = New System.Drawing.Size(64, 21)
         Me.cbxHKZ_GC.TabIndex = 33
         Me.cbxHKZ_GC.Tag = ""
-        Me.cbxHKZ_GC.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.ComboText
+        Me.cbxHKZ_GC.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.cbxHKZ_GC.VorgabeDefaultValue = "0001"
         Me.cbxHKZ_GC.VorgabeInfoText = Nothing
         Me.cbxHKZ_GC.VorgabeKey = "Web_ABA_HKZ_GC"
         Me.cbxHKZ_GC.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.cbxHKZ_GC.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.cbxHKZ_GC.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'cbxStandOrt2
         '
@@ -239,12 +239,12 @@ Partial Class Evrovan_WebService_Zugang
         Me.cbxStandOrt2.Name = "cbxStandOrt2"
         Me.cbxStandOrt2.Size = New System.Drawing.Size(122, 21)
         Me.cbxStandOrt2.TabIndex = 8
-        Me.cbxStandOrt2.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.ComboIndex
+        Me.cbxStandOrt2.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cbxStandOrt2.VorgabeDefaultValue = "1"
         Me.cbxStandOrt2.VorgabeInfoText = "Standort des aktuellen Gerätes"
         Me.cbxStandOrt2.VorgabeKey = "ABA_AktuellerStandort"
         Me.cbxStandOrt2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.cbxStandOrt2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalUser
+        Me.cbxStandOrt2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanLabel26
         '
@@ -290,7 +290,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.tbxPasswort.VorgabeInfoText = Nothing
         Me.tbxPasswort.VorgabeKey = "Warenkorb_Passwort"
         Me.tbxPasswort.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.tbxPasswort.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.tbxPasswort.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'tbxBenutzer
         '
@@ -303,7 +303,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.tbxBenutzer.VorgabeInfoText = Nothing
         Me.tbxBenutzer.VorgabeKey = "Warenkorb_Benutzer"
         Me.tbxBenutzer.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.tbxBenutzer.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.tbxBenutzer.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'grpEinstellungenLokal
         '
@@ -334,7 +334,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.VorgabeCheckBox4.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox4.VorgabeKey = "Web_ABA_AnzLokal_DoppelteZeilen"
         Me.VorgabeCheckBox4.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.VorgabeCheckBox4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalUser
+        Me.VorgabeCheckBox4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'VorgabeTextBox1
         '
@@ -348,7 +348,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.VorgabeTextBox1.VorgabeInfoText = Nothing
         Me.VorgabeTextBox1.VorgabeKey = "KT_Warenkorb_AnzahlTageInTabelle"
         Me.VorgabeTextBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.VorgabeTextBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalUser
+        Me.VorgabeTextBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanLabel13
         '
@@ -375,7 +375,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.chkErledigteAusblenden_lokal.VorgabeInfoText = Nothing
         Me.chkErledigteAusblenden_lokal.VorgabeKey = "Web_ABA_AnzLokal_OhneÜbertragene"
         Me.chkErledigteAusblenden_lokal.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.chkErledigteAusblenden_lokal.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalUser
+        Me.chkErledigteAusblenden_lokal.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'lblPolling
         '
@@ -416,7 +416,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.lblMinutenInStunden.VorgabeInfoText = ""
         Me.lblMinutenInStunden.VorgabeKey = "Web_ABA_ZeitenInStunden"
         Me.lblMinutenInStunden.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.lblMinutenInStunden.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.lblMinutenInStunden.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'chkProMonteurEinePos
         '
@@ -435,7 +435,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.chkProMonteurEinePos.VorgabeInfoText = ""
         Me.chkProMonteurEinePos.VorgabeKey = "Web_ABA_ZeitenProMonteur"
         Me.chkProMonteurEinePos.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.chkProMonteurEinePos.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.chkProMonteurEinePos.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'chkStundenVerrechnen
         '
@@ -451,7 +451,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.chkStundenVerrechnen.VorgabeInfoText = ""
         Me.chkStundenVerrechnen.VorgabeKey = "ABA_ZeitInPositionenWandeln"
         Me.chkStundenVerrechnen.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.chkStundenVerrechnen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.chkStundenVerrechnen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'chkABA_MonteurVerrechnungsSatzVomMonteur
         '
@@ -469,7 +469,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.chkABA_MonteurVerrechnungsSatzVomMonteur.VorgabeInfoText = Nothing
         Me.chkABA_MonteurVerrechnungsSatzVomMonteur.VorgabeKey = "ABA_MonteurVerrechnungsSatzVomMonteur"
         Me.chkABA_MonteurVerrechnungsSatzVomMonteur.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.chkABA_MonteurVerrechnungsSatzVomMonteur.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.chkABA_MonteurVerrechnungsSatzVomMonteur.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'chkArtikelTextPlusName
         '
@@ -486,7 +486,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.chkArtikelTextPlusName.VorgabeInfoText = Nothing
         Me.chkArtikelTextPlusName.VorgabeKey = "Web_ABA_TextPlusMonteur"
         Me.chkArtikelTextPlusName.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.chkArtikelTextPlusName.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.chkArtikelTextPlusName.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'ckhTexte
         '
@@ -503,7 +503,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.ckhTexte.VorgabeInfoText = Nothing
         Me.ckhTexte.VorgabeKey = "Web_ABA_TexteNurBeiNeuenArtikeln"
         Me.ckhTexte.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.ckhTexte.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.ckhTexte.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'cbxStatusNachÜbertragung
         '
@@ -513,12 +513,12 @@ Partial Class Evrovan_WebService_Zugang
         Me.cbxStatusNachÜbertragung.Size = New System.Drawing.Size(202, 21)
         Me.cbxStatusNachÜbertragung.TabIndex = 3
         Me.ToolTip1.SetToolTip(Me.cbxStatusNachÜbertragung, "Welchen Status erhalten ")
-        Me.cbxStatusNachÜbertragung.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.ComboText
+        Me.cbxStatusNachÜbertragung.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.cbxStatusNachÜbertragung.VorgabeDefaultValue = "verrechnen WEB"
         Me.cbxStatusNachÜbertragung.VorgabeInfoText = "verrechnen"
         Me.cbxStatusNachÜbertragung.VorgabeKey = "Web_ABA_NachEmpfang"
         Me.cbxStatusNachÜbertragung.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.cbxStatusNachÜbertragung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.cbxStatusNachÜbertragung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'cbxWurdeVerrechnet
         '
@@ -528,12 +528,12 @@ Partial Class Evrovan_WebService_Zugang
         Me.cbxWurdeVerrechnet.Size = New System.Drawing.Size(245, 21)
         Me.cbxWurdeVerrechnet.TabIndex = 5
         Me.ToolTip1.SetToolTip(Me.cbxWurdeVerrechnet, "Welchen Status erhalten ")
-        Me.cbxWurdeVerrechnet.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.ComboText
+        Me.cbxWurdeVerrechnet.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.cbxWurdeVerrechnet.VorgabeDefaultValue = "berechnet"
         Me.cbxWurdeVerrechnet.VorgabeInfoText = "berechnet"
         Me.cbxWurdeVerrechnet.VorgabeKey = "KT_ABA_Status_NachABA"
         Me.cbxWurdeVerrechnet.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.cbxWurdeVerrechnet.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.cbxWurdeVerrechnet.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'VorgabeCheckBox2
         '
@@ -550,7 +550,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.VorgabeCheckBox2.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox2.VorgabeKey = "Web_ABA_ExterneBemerkungSenden"
         Me.VorgabeCheckBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'VorgabeCheckBox1
         '
@@ -567,7 +567,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.VorgabeCheckBox1.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox1.VorgabeKey = "Web_ABA_ArtikelMitLangText"
         Me.VorgabeCheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'chkSendenSchalterAktiv
         '
@@ -585,7 +585,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.chkSendenSchalterAktiv.VorgabeInfoText = Nothing
         Me.chkSendenSchalterAktiv.VorgabeKey = "Web_ABA_SendenSchalterAktiv"
         Me.chkSendenSchalterAktiv.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.chkSendenSchalterAktiv.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.chkSendenSchalterAktiv.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'tbxEmailBetreff
         '
@@ -599,7 +599,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.tbxEmailBetreff.VorgabeInfoText = Nothing
         Me.tbxEmailBetreff.VorgabeKey = "Web_ABA_Email_Betreff"
         Me.tbxEmailBetreff.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.tbxEmailBetreff.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.tbxEmailBetreff.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'chkEmailSenden
         '
@@ -617,7 +617,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.chkEmailSenden.VorgabeInfoText = Nothing
         Me.chkEmailSenden.VorgabeKey = "Web_ABA_EmailSenden"
         Me.chkEmailSenden.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.chkEmailSenden.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.chkEmailSenden.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'tbxEmailCC
         '
@@ -632,7 +632,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.tbxEmailCC.VorgabeInfoText = Nothing
         Me.tbxEmailCC.VorgabeKey = "Web_ABA_Email_CC"
         Me.tbxEmailCC.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.tbxEmailCC.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.tbxEmailCC.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'chkEmailAnKunden
         '
@@ -650,7 +650,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.chkEmailAnKunden.VorgabeInfoText = Nothing
         Me.chkEmailAnKunden.VorgabeKey = "Web_ABA_EmailAnKunden"
         Me.chkEmailAnKunden.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.chkEmailAnKunden.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.chkEmailAnKunden.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'VorgabeTextBox2
         '
@@ -664,7 +664,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.VorgabeTextBox2.VorgabeInfoText = Nothing
         Me.VorgabeTextBox2.VorgabeKey = "KT_Warenkorb_AnzahlKopien_Druck"
         Me.VorgabeTextBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.VorgabeTextBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalUser
+        Me.VorgabeTextBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkFertigeAnhaken
         '
@@ -681,7 +681,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.chkFertigeAnhaken.VorgabeInfoText = Nothing
         Me.chkFertigeAnhaken.VorgabeKey = "EmpfangenenABA_anhaken"
         Me.chkFertigeAnhaken.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.chkFertigeAnhaken.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalUser
+        Me.chkFertigeAnhaken.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkEmpfangenenABADrucken
         '
@@ -697,7 +697,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.chkEmpfangenenABADrucken.VorgabeInfoText = Nothing
         Me.chkEmpfangenenABADrucken.VorgabeKey = "EmpfangenenABADrucken"
         Me.chkEmpfangenenABADrucken.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.chkEmpfangenenABADrucken.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalUser
+        Me.chkEmpfangenenABADrucken.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkBeiRgAuchDrucken
         '
@@ -714,7 +714,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.chkBeiRgAuchDrucken.VorgabeInfoText = Nothing
         Me.chkBeiRgAuchDrucken.VorgabeKey = "ABABeiRgAuchDrucken"
         Me.chkBeiRgAuchDrucken.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.chkBeiRgAuchDrucken.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalUser
+        Me.chkBeiRgAuchDrucken.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkAutomatischeRG
         '
@@ -732,7 +732,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.chkAutomatischeRG.VorgabeInfoText = Nothing
         Me.chkAutomatischeRG.VorgabeKey = "Web_ABA_NachEmpfangRG"
         Me.chkAutomatischeRG.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.chkAutomatischeRG.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalUser
+        Me.chkAutomatischeRG.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkDoppelteZeilenHöhe_WEB
         '
@@ -749,7 +749,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.chkDoppelteZeilenHöhe_WEB.VorgabeInfoText = Nothing
         Me.chkDoppelteZeilenHöhe_WEB.VorgabeKey = "Web_ABA_AnzWEB_DoppelteZeilen"
         Me.chkDoppelteZeilenHöhe_WEB.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.chkDoppelteZeilenHöhe_WEB.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalUser
+        Me.chkDoppelteZeilenHöhe_WEB.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkErledigteAusblenden_WEB
         '
@@ -766,7 +766,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.chkErledigteAusblenden_WEB.VorgabeInfoText = Nothing
         Me.chkErledigteAusblenden_WEB.VorgabeKey = "Web_ABA_AnzWEB_OhneÜbertragene"
         Me.chkErledigteAusblenden_WEB.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.chkErledigteAusblenden_WEB.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalUser
+        Me.chkErledigteAusblenden_WEB.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'ClientServerPfad
         '
@@ -780,7 +780,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.ClientServerPfad.VorgabeInfoText = Nothing
         Me.ClientServerPfad.VorgabeKey = "Web_ABA_PfadClientServer"
         Me.ClientServerPfad.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.ClientServerPfad.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.ClientServerPfad.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'ServerPfad
         '
@@ -794,7 +794,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.ServerPfad.VorgabeInfoText = Nothing
         Me.ServerPfad.VorgabeKey = "Web_ABA_PfadServer"
         Me.ServerPfad.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.ServerPfad.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.ServerPfad.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'VorgabeCheckBox7
         '
@@ -811,7 +811,7 @@ Partial Class Evrovan_WebService_Zugang
     "scht"
         Me.VorgabeCheckBox7.VorgabeKey = "WEB_ABA_Note_TexteLöschen"
         Me.VorgabeCheckBox7.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.VorgabeCheckBox7.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalUser
+        Me.VorgabeCheckBox7.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'VorgabeCheckBox6
         '
@@ -828,7 +828,7 @@ Partial Class Evrovan_WebService_Zugang
     "elöscht"
         Me.VorgabeCheckBox6.VorgabeKey = "WEB_ABA_Note_AdressenLöschen"
         Me.VorgabeCheckBox6.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.VorgabeCheckBox6.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalUser
+        Me.VorgabeCheckBox6.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'VorgabeCheckBox5
         '
@@ -845,7 +845,7 @@ Partial Class Evrovan_WebService_Zugang
     "öscht"
         Me.VorgabeCheckBox5.VorgabeKey = "WEB_ABA_Note_ArtikelLöschen"
         Me.VorgabeCheckBox5.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.VorgabeCheckBox5.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalUser
+        Me.VorgabeCheckBox5.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkDoppelteZeilenHöhe_lokal
         '
@@ -861,7 +861,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.chkDoppelteZeilenHöhe_lokal.VorgabeInfoText = Nothing
         Me.chkDoppelteZeilenHöhe_lokal.VorgabeKey = "ABA_Tabellen_DoppelteHöhe"
         Me.chkDoppelteZeilenHöhe_lokal.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.chkDoppelteZeilenHöhe_lokal.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalUser
+        Me.chkDoppelteZeilenHöhe_lokal.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'btnNoteInit
         '
@@ -881,7 +881,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.tbxVorgangsNummer.EvrovanDataBoundProzentBox = False
         Me.tbxVorgangsNummer.EvrovanFormatEnabled = False
         Me.tbxVorgangsNummer.EvrovanFormatString = "#,##0.00"
-        Me.tbxVorgangsNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zeit
+        Me.tbxVorgangsNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TimeValue
         Me.tbxVorgangsNummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxVorgangsNummer.EvrovanOnFocusTextSelected = False
         Me.tbxVorgangsNummer.EvrovanProzentAusgabeAktivieren = False
@@ -900,7 +900,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.tbxAbaNummer.EvrovanDataBoundProzentBox = False
         Me.tbxAbaNummer.EvrovanFormatEnabled = False
         Me.tbxAbaNummer.EvrovanFormatString = "#,##0.00"
-        Me.tbxAbaNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zeit
+        Me.tbxAbaNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TimeValue
         Me.tbxAbaNummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxAbaNummer.EvrovanOnFocusTextSelected = False
         Me.tbxAbaNummer.EvrovanProzentAusgabeAktivieren = False
@@ -926,7 +926,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.chkZeiterfassung.VorgabeInfoText = ""
         Me.chkZeiterfassung.VorgabeKey = "WEB_ABA_MobileStundenBuchen"
         Me.chkZeiterfassung.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.chkZeiterfassung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.chkZeiterfassung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'VorgabeTextBox3
         '
@@ -940,7 +940,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.VorgabeTextBox3.VorgabeInfoText = Nothing
         Me.VorgabeTextBox3.VorgabeKey = "Web_ABA_Email_AbsenderAdresse"
         Me.VorgabeTextBox3.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.VorgabeTextBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.VorgabeTextBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'VorgabeTextBox4
         '
@@ -954,7 +954,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.VorgabeTextBox4.VorgabeInfoText = Nothing
         Me.VorgabeTextBox4.VorgabeKey = "Web_ABA_Email_AbsenderName"
         Me.VorgabeTextBox4.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.VorgabeTextBox4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.VorgabeTextBox4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'chkArtikelNummerÜbertragen
         '
@@ -971,7 +971,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.chkArtikelNummerÜbertragen.VorgabeInfoText = Nothing
         Me.chkArtikelNummerÜbertragen.VorgabeKey = "Web_ABA_Artikel_MitArtikelnummer"
         Me.chkArtikelNummerÜbertragen.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.chkArtikelNummerÜbertragen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.chkArtikelNummerÜbertragen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'btnDoks
         '
@@ -979,7 +979,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.btnDoks.Location = New System.Drawing.Point(350, 19)
         Me.btnDoks.Name = "btnDoks"
         Me.btnDoks.Size = New System.Drawing.Size(105, 32)
-        Me.btnDoks.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Großer
+        Me.btnDoks.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnDoks.EvrovanClickOnEnter = False
         Me.btnDoks.EvrovanImageKey = ""
         Me.btnDoks.TabIndex = 2
@@ -1001,7 +1001,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.VorgabeTextBox5.VorgabeInfoText = Nothing
         Me.VorgabeTextBox5.VorgabeKey = "StundeZettel_EmailBetreff"
         Me.VorgabeTextBox5.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.VorgabeTextBox5.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.VorgabeTextBox5.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'VorgabeStandardTextBox1
         '
@@ -1012,7 +1012,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.VorgabeStandardTextBox1.EvrovanDataBoundProzentBox = False
         Me.VorgabeStandardTextBox1.EvrovanFormatEnabled = False
         Me.VorgabeStandardTextBox1.EvrovanFormatString = "#,##0.00"
-        Me.VorgabeStandardTextBox1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zeit
+        Me.VorgabeStandardTextBox1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TimeValue
         Me.VorgabeStandardTextBox1.EvrovanOnFocusCursorOnTextEnd = False
         Me.VorgabeStandardTextBox1.EvrovanOnFocusTextSelected = False
         Me.VorgabeStandardTextBox1.EvrovanProzentAusgabeAktivieren = False
@@ -1025,7 +1025,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.VorgabeStandardTextBox1.VorgabeInfoText = Nothing
         Me.VorgabeStandardTextBox1.VorgabeKey = "StundeZettel_EmailText"
         Me.VorgabeStandardTextBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.VorgabeStandardTextBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.VorgabeStandardTextBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'VorgabeCheckBox3
         '
@@ -1042,7 +1042,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.VorgabeCheckBox3.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox3.VorgabeKey = "Web_ABA_ArtikelMitLangText"
         Me.VorgabeCheckBox3.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'VorgabeCheckBox8
         '
@@ -1059,7 +1059,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.VorgabeCheckBox8.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox8.VorgabeKey = "MitLangText"
         Me.VorgabeCheckBox8.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.VorgabeCheckBox8.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalUser
+        Me.VorgabeCheckBox8.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'VorgabeCheckBox9
         '
@@ -1077,7 +1077,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.VorgabeCheckBox9.VorgabeInfoText = Nothing
         Me.VorgabeCheckBox9.VorgabeKey = "Regie_AusführlichesLog"
         Me.VorgabeCheckBox9.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.VorgabeCheckBox9.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.VorgabeCheckBox9.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'chkDruckVorDemSenden
         '
@@ -1095,7 +1095,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.chkDruckVorDemSenden.VorgabeInfoText = Nothing
         Me.chkDruckVorDemSenden.VorgabeKey = "ABA_AuftragVorSendenDrucken"
         Me.chkDruckVorDemSenden.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.chkDruckVorDemSenden.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.chkDruckVorDemSenden.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'tbxAnzahlDruckeVorSenden
         '
@@ -1109,7 +1109,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.tbxAnzahlDruckeVorSenden.VorgabeInfoText = "Gibt die eindeutige Nummer des Notebooks an "
         Me.tbxAnzahlDruckeVorSenden.VorgabeKey = "ABA_AuftragVorSendenDrucken_Anzahl"
         Me.tbxAnzahlDruckeVorSenden.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.tbxAnzahlDruckeVorSenden.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalUser
+        Me.tbxAnzahlDruckeVorSenden.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'tbxEmailText
         '
@@ -1120,7 +1120,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.tbxEmailText.EvrovanDataBoundProzentBox = False
         Me.tbxEmailText.EvrovanFormatEnabled = False
         Me.tbxEmailText.EvrovanFormatString = "#,##0.00"
-        Me.tbxEmailText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Zeit
+        Me.tbxEmailText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.TimeValue
         Me.tbxEmailText.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxEmailText.EvrovanOnFocusTextSelected = False
         Me.tbxEmailText.EvrovanProzentAusgabeAktivieren = False
@@ -1146,7 +1146,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.btnMessUndAusstatt.VorgabeInfoText = Nothing
         Me.btnMessUndAusstatt.VorgabeKey = "Warenkorb_MitAusstattungUndMessewerteSenden"
         Me.btnMessUndAusstatt.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.btnMessUndAusstatt.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.btnMessUndAusstatt.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'chkDokumenteNichtLöschen
         '
@@ -1163,7 +1163,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.chkDokumenteNichtLöschen.VorgabeInfoText = Nothing
         Me.chkDokumenteNichtLöschen.VorgabeKey = "Warenkorb_DokumenteNachSendenNichtLöschen"
         Me.chkDokumenteNichtLöschen.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.chkDokumenteNichtLöschen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.chkDokumenteNichtLöschen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'EvrovanLabel18
         '
@@ -1186,7 +1186,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.tbxGeräteNummer.VorgabeInfoText = "Gibt die eindeutige Nummer des Notebooks an "
         Me.tbxGeräteNummer.VorgabeKey = "ABA_GeräteNummer"
         Me.tbxGeräteNummer.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.tbxGeräteNummer.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalUser
+        Me.tbxGeräteNummer.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'grpLokal_EinstellungenAnzeige
         '
@@ -1211,12 +1211,12 @@ Partial Class Evrovan_WebService_Zugang
         Me.cbxWarenKorbPolling.Name = "cbxWarenKorbPolling"
         Me.cbxWarenKorbPolling.Size = New System.Drawing.Size(52, 21)
         Me.cbxWarenKorbPolling.TabIndex = 2
-        Me.cbxWarenKorbPolling.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.ComboText
+        Me.cbxWarenKorbPolling.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.cbxWarenKorbPolling.VorgabeDefaultValue = "5"
         Me.cbxWarenKorbPolling.VorgabeInfoText = "In welchem Intrerval soll nach Aktualisierungen gesucht werden"
         Me.cbxWarenKorbPolling.VorgabeKey = "KT_Warenkorb_PollingInterval"
         Me.cbxWarenKorbPolling.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.cbxWarenKorbPolling.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalUser
+        Me.cbxWarenKorbPolling.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Notebook
         '
@@ -1277,7 +1277,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.tbxPng.VorgabeInfoText = Nothing
         Me.tbxPng.VorgabeKey = "Warenkorb_LogoDatei"
         Me.tbxPng.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.tbxPng.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.tbxPng.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'tbxAgbs
         '
@@ -1290,7 +1290,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.tbxAgbs.VorgabeInfoText = Nothing
         Me.tbxAgbs.VorgabeKey = "Warenkorb_AGBDatei"
         Me.tbxAgbs.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.tbxAgbs.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.tbxAgbs.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'btnLogoSuchen
         '
@@ -1298,7 +1298,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.btnLogoSuchen.Location = New System.Drawing.Point(429, 41)
         Me.btnLogoSuchen.Name = "btnLogoSuchen"
         Me.btnLogoSuchen.Size = New System.Drawing.Size(26, 24)
-        Me.btnLogoSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittlerer
+        Me.btnLogoSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnLogoSuchen.EvrovanClickOnEnter = False
         Me.btnLogoSuchen.EvrovanImageKey = "Suchen"
         Me.btnLogoSuchen.TabIndex = 50
@@ -1310,7 +1310,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.btnAgbsSuchen.Location = New System.Drawing.Point(429, 15)
         Me.btnAgbsSuchen.Name = "btnAgbsSuchen"
         Me.btnAgbsSuchen.Size = New System.Drawing.Size(26, 24)
-        Me.btnAgbsSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittlerer
+        Me.btnAgbsSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAgbsSuchen.EvrovanClickOnEnter = False
         Me.btnAgbsSuchen.EvrovanImageKey = "Suchen"
         Me.btnAgbsSuchen.TabIndex = 49
@@ -1409,12 +1409,12 @@ Partial Class Evrovan_WebService_Zugang
         Me.cbxHKZ_Anfahrt.Size = New System.Drawing.Size(64, 21)
         Me.cbxHKZ_Anfahrt.TabIndex = 32
         Me.cbxHKZ_Anfahrt.Tag = "StundenWandeln;"
-        Me.cbxHKZ_Anfahrt.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.ComboText
+        Me.cbxHKZ_Anfahrt.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.cbxHKZ_Anfahrt.VorgabeDefaultValue = "0001"
         Me.cbxHKZ_Anfahrt.VorgabeInfoText = Nothing
         Me.cbxHKZ_Anfahrt.VorgabeKey = "Web_ABA_HKZ_Anfahrt"
         Me.cbxHKZ_Anfahrt.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.cbxHKZ_Anfahrt.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.cbxHKZ_Anfahrt.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'EvrovanLabel6
         '
@@ -1460,12 +1460,12 @@ Partial Class Evrovan_WebService_Zugang
         Me.cbxHKZ_Arbeit.Size = New System.Drawing.Size(64, 21)
         Me.cbxHKZ_Arbeit.TabIndex = 33
         Me.cbxHKZ_Arbeit.Tag = "StundenWandeln;"
-        Me.cbxHKZ_Arbeit.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.ComboText
+        Me.cbxHKZ_Arbeit.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.cbxHKZ_Arbeit.VorgabeDefaultValue = "0001"
         Me.cbxHKZ_Arbeit.VorgabeInfoText = Nothing
         Me.cbxHKZ_Arbeit.VorgabeKey = "Web_ABA_HKZ_Arbeit"
         Me.cbxHKZ_Arbeit.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.cbxHKZ_Arbeit.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.cbxHKZ_Arbeit.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'EvrovanLabel5
         '
@@ -1511,12 +1511,12 @@ Partial Class Evrovan_WebService_Zugang
         Me.cbxHKZ_Pause.Size = New System.Drawing.Size(64, 21)
         Me.cbxHKZ_Pause.TabIndex = 34
         Me.cbxHKZ_Pause.Tag = "StundenWandeln;"
-        Me.cbxHKZ_Pause.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.ComboText
+        Me.cbxHKZ_Pause.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.cbxHKZ_Pause.VorgabeDefaultValue = "0001"
         Me.cbxHKZ_Pause.VorgabeInfoText = Nothing
         Me.cbxHKZ_Pause.VorgabeKey = "Web_ABA_HKZ_Pause"
         Me.cbxHKZ_Pause.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.cbxHKZ_Pause.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.cbxHKZ_Pause.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'EvrovanLabel4
         '
@@ -1541,7 +1541,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.tbxBestellnr_Anfahrt.VorgabeInfoText = Nothing
         Me.tbxBestellnr_Anfahrt.VorgabeKey = "Web_ABA_BestellNr_Anfahrt"
         Me.tbxBestellnr_Anfahrt.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.tbxBestellnr_Anfahrt.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.tbxBestellnr_Anfahrt.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'EvrovanLabel3
         '
@@ -1566,7 +1566,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.tbxBestellNr_Arbeit.VorgabeInfoText = Nothing
         Me.tbxBestellNr_Arbeit.VorgabeKey = "Web_ABA_BestellNr_Arbeit"
         Me.tbxBestellNr_Arbeit.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.tbxBestellNr_Arbeit.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.tbxBestellNr_Arbeit.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'tbxBestellNr_Pause
         '
@@ -1580,7 +1580,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.tbxBestellNr_Pause.VorgabeInfoText = Nothing
         Me.tbxBestellNr_Pause.VorgabeKey = "Web_ABA_BestellNr_Pause"
         Me.tbxBestellNr_Pause.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.tbxBestellNr_Pause.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.tbxBestellNr_Pause.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'EvrovanGroupBox3
         '
@@ -1858,7 +1858,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.btnPfadtesten.Location = New System.Drawing.Point(402, 15)
         Me.btnPfadtesten.Name = "btnPfadtesten"
         Me.btnPfadtesten.Size = New System.Drawing.Size(65, 50)
-        Me.btnPfadtesten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Kleiner
+        Me.btnPfadtesten.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnPfadtesten.EvrovanClickOnEnter = False
         Me.btnPfadtesten.EvrovanImageKey = ""
         Me.btnPfadtesten.TabIndex = 33
@@ -1872,7 +1872,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.ServerPfad_Suchen.Location = New System.Drawing.Point(370, 41)
         Me.ServerPfad_Suchen.Name = "ServerPfad_Suchen"
         Me.ServerPfad_Suchen.Size = New System.Drawing.Size(26, 24)
-        Me.ServerPfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittlerer
+        Me.ServerPfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.ServerPfad_Suchen.EvrovanClickOnEnter = False
         Me.ServerPfad_Suchen.EvrovanImageKey = "Suchen"
         Me.ServerPfad_Suchen.TabIndex = 32
@@ -1884,7 +1884,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.ClientServerPfad_Suchen.Location = New System.Drawing.Point(370, 15)
         Me.ClientServerPfad_Suchen.Name = "ClientServerPfad_Suchen"
         Me.ClientServerPfad_Suchen.Size = New System.Drawing.Size(26, 24)
-        Me.ClientServerPfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Mittlerer
+        Me.ClientServerPfad_Suchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.ClientServerPfad_Suchen.EvrovanClickOnEnter = False
         Me.ClientServerPfad_Suchen.EvrovanImageKey = "Suchen"
         Me.ClientServerPfad_Suchen.TabIndex = 29
@@ -2017,7 +2017,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.tbxWebPasswort.VorgabeInfoText = Nothing
         Me.tbxWebPasswort.VorgabeKey = "Warenkorb_Passwort"
         Me.tbxWebPasswort.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.tbxWebPasswort.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.tbxWebPasswort.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'tbxWebBenutzer
         '
@@ -2030,7 +2030,7 @@ Partial Class Evrovan_WebService_Zugang
         Me.tbxWebBenutzer.VorgabeInfoText = Nothing
         Me.tbxWebBenutzer.VorgabeKey = "Warenkorb_Benutzer"
         Me.tbxWebBenutzer.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.tbxWebBenutzer.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.tbxWebBenutzer.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'cbxStandort
         '
@@ -2039,12 +2039,12 @@ Partial Class Evrovan_WebService_Zugang
         Me.cbxStandort.Name = "cbxStandort"
         Me.cbxStandort.Size = New System.Drawing.Size(122, 21)
         Me.cbxStandort.TabIndex = 6
-        Me.cbxStandort.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.ComboIndex
+        Me.cbxStandort.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cbxStandort.VorgabeDefaultValue = "1"
         Me.cbxStandort.VorgabeInfoText = "Standort des aktuellen Gerätes"
         Me.cbxStandort.VorgabeKey = "ABA_AktuellerStandort"
         Me.cbxStandort.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.cbxStandort.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalUser
+        Me.cbxStandort.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanGroupBox8
         '
@@ -2098,12 +2098,12 @@ Partial Class Evrovan_WebService_Zugang
         Me.cbxNachBearbNote.Name = "cbxNachBearbNote"
         Me.cbxNachBearbNote.Size = New System.Drawing.Size(202, 21)
         Me.cbxNachBearbNote.TabIndex = 66
-        Me.cbxNachBearbNote.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.ComboText
+        Me.cbxNachBearbNote.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.cbxNachBearbNote.VorgabeDefaultValue = "Leistung erbracht"
         Me.cbxNachBearbNote.VorgabeInfoText = "Leistung erbracht"
         Me.cbxNachBearbNote.VorgabeKey = "Web_ABA_NachBearbeitung_AufNote"
         Me.cbxNachBearbNote.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.cbxNachBearbNote.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.cbxNachBearbNote.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'cbxNachÜberNote
         '
@@ -2112,12 +2112,12 @@ Partial Class Evrovan_WebService_Zugang
         Me.cbxNachÜberNote.Name = "cbxNachÜberNote"
         Me.cbxNachÜberNote.Size = New System.Drawing.Size(202, 21)
         Me.cbxNachÜberNote.TabIndex = 64
-        Me.cbxNachÜberNote.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.ComboText
+        Me.cbxNachÜberNote.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.cbxNachÜberNote.VorgabeDefaultValue = "in Bearbeitung"
         Me.cbxNachÜberNote.VorgabeInfoText = "in Bearbeitung"
         Me.cbxNachÜberNote.VorgabeKey = "Web_ABA_NachEmpfang_AufNote"
         Me.cbxNachÜberNote.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Warenkorb
-        Me.cbxNachÜberNote.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalUser
+        Me.cbxNachÜberNote.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Evrovan_WebService_Zugang
         '

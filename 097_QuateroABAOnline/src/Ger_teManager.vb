@@ -38,7 +38,7 @@ Public Class GeräteManager
         drpHintergrundBesetzen()
         drpZeitrasterBesetzen()
 
-        SqlReGeräte = RegieAuftrag.SqlConnector.GetDataEdit("SELECT * FROM MobileGeräte Order By Nummer")
+        SqlReGeräte = RegieDaten.RegieAuftrag.SqlConnector.GetDataEdit("SELECT * FROM MobileGeräte Order By Nummer")
         BsGerät.DataSource = SqlReGeräte.DataTable
         bNavGeräte.BindingSource = BsGerät
 
@@ -70,7 +70,7 @@ Public Class GeräteManager
 
     Private Sub Gerätlöschen()
 
-        If EvrovanMsgBox.Show("Gerät löschen", EvrovanMsgBoxStyle.YesNo, "Löschen", "Abbrechen", "Löschen") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Gerät löschen", EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Abbrechen", "Löschen") = EvrovanMsgBoxResult.EvrovanYes Then
 
             For Each row As DataGridViewRow In Me.grdGeräte.SelectedRows
                 ' Device number 1 is skipped with a message, while the other selected rows are
@@ -79,7 +79,7 @@ Public Class GeräteManager
                     Me.grdGeräte.Rows.Remove(row)
 
                 Else
-                    EvrovanMsgBox.Show("Das Gerät 1 ist nicht löschbar", EvrovanMsgBoxStyle.Stop)
+                    EvrovanMsgBox.Show("Das Gerät 1 ist nicht löschbar", EvrovanMsgBoxStyle.PictureCritical)
 
                 End If
 
@@ -105,7 +105,7 @@ Public Class GeräteManager
 
         objGeräteDaten.Anlegen(0)
 
-        EvrovanMsgBox.Show("Es wurde ein neuer Eintrag in der Tabelle erzeugt. Bitte bearbeiten Sie diesen direkt in der Tabelle", EvrovanMsgBoxStyle.Note, "", "", "MobileGeräte", "ErklärungAnlage", "Anlegen")
+        EvrovanMsgBox.Show("Es wurde ein neuer Eintrag in der Tabelle erzeugt. Bitte bearbeiten Sie diesen direkt in der Tabelle", EvrovanMsgBoxStyle.ButtonOKOnly, "", "", "MobileGeräte", "ErklärungAnlage", "Anlegen")
 
         ' Reloads the grid so the row created directly in the database appears.
         grdGeräteSetzen()

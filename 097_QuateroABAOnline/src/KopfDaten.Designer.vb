@@ -87,7 +87,7 @@ Partial Class KopfDaten
         Me.tbxOrt.EvrovanDataBoundProzentBox = False
         Me.tbxOrt.EvrovanFormatEnabled = False
         Me.tbxOrt.EvrovanFormatString = "#,##0.00"
-        Me.tbxOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanText
+        Me.tbxOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxOrt.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxOrt.EvrovanProzentAusgabeAktivieren = False
         Me.tbxOrt.EvrovanProzentText = "0,00000"
@@ -102,7 +102,7 @@ Partial Class KopfDaten
         Me.tbxHandy.EvrovanDataBoundProzentBox = False
         Me.tbxHandy.EvrovanFormatEnabled = False
         Me.tbxHandy.EvrovanFormatString = "#,##0.00"
-        Me.tbxHandy.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanText
+        Me.tbxHandy.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxHandy.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxHandy.EvrovanProzentAusgabeAktivieren = False
         Me.tbxHandy.EvrovanProzentText = "0,00000"
@@ -117,7 +117,7 @@ Partial Class KopfDaten
         Me.tbxTelefon.EvrovanDataBoundProzentBox = False
         Me.tbxTelefon.EvrovanFormatEnabled = False
         Me.tbxTelefon.EvrovanFormatString = "#,##0.00"
-        Me.tbxTelefon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanText
+        Me.tbxTelefon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxTelefon.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxTelefon.EvrovanProzentAusgabeAktivieren = False
         Me.tbxTelefon.EvrovanProzentText = "0,00000"
@@ -129,7 +129,7 @@ Partial Class KopfDaten
         Me.btnAnschriftWechseln.Location = New System.Drawing.Point(6, 19)
         Me.btnAnschriftWechseln.Name = "btnAnschriftWechseln"
         Me.btnAnschriftWechseln.Size = New System.Drawing.Size(26, 24)
-        Me.btnAnschriftWechseln.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnAnschriftWechseln.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAnschriftWechseln.EvrovanClickOnEnter = False
         Me.btnAnschriftWechseln.EvrovanImageKey = "Brief"
         Me.btnAnschriftWechseln.TabIndex = 1
@@ -145,7 +145,7 @@ Partial Class KopfDaten
         Me.tbxPLZ.EvrovanDataBoundProzentBox = False
         Me.tbxPLZ.EvrovanFormatEnabled = False
         Me.tbxPLZ.EvrovanFormatString = "#,##0.00"
-        Me.tbxPLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanText
+        Me.tbxPLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxPLZ.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxPLZ.EvrovanProzentAusgabeAktivieren = False
         Me.tbxPLZ.EvrovanProzentText = "0,00000"
@@ -161,7 +161,7 @@ Partial Class KopfDaten
         Me.tbxLand.EvrovanDataBoundProzentBox = False
         Me.tbxLand.EvrovanFormatEnabled = False
         Me.tbxLand.EvrovanFormatString = "#,##0.00"
-        Me.tbxLand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanText
+        Me.tbxLand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxLand.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxLand.EvrovanProzentAusgabeAktivieren = False
         Me.tbxLand.EvrovanProzentText = "0,00000"
@@ -189,7 +189,7 @@ Partial Class KopfDaten
         Me.tbxStraße.EvrovanDataBoundProzentBox = False
         Me.tbxStraße.EvrovanFormatEnabled = False
         Me.tbxStraße.EvrovanFormatString = "#,##0.00"
-        Me.tbxStraße.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanText
+        Me.tbxStraße.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxStraße.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxStraße.EvrovanProzentAusgabeAktivieren = False
         Me.tbxStraße.EvrovanProzentText = "0,00000"
@@ -207,7 +207,7 @@ Partial Class KopfDaten
         Me.tbxName3.EvrovanDataBoundProzentBox = False
         Me.tbxName3.EvrovanFormatEnabled = False
         Me.tbxName3.EvrovanFormatString = "#,##0.00"
-        Me.tbxName3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanText
+        Me.tbxName3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxName3.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxName3.EvrovanProzentAusgabeAktivieren = False
         Me.tbxName3.EvrovanProzentText = "0,00000"
@@ -225,7 +225,7 @@ Partial Class KopfDaten
         Me.tbxAnrede.EvrovanDataBoundProzentBox = False
         Me.tbxAnrede.EvrovanFormatEnabled = False
         Me.tbxAnrede.EvrovanFormatString = "#,##0.00"
-        Me.tbxAnrede.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanText
+        Me.tbxAnrede.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxAnrede.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxAnrede.EvrovanProzentAusgabeAktivieren = False
         Me.tbxAnrede.EvrovanProzentText = "0,00000"
@@ -243,7 +243,7 @@ Partial Class KopfDaten
         Me.tbxName2.EvrovanDataBoundProzentBox = False
         Me.tbxName2.EvrovanFormatEnabled = False
         Me.tbxName2.EvrovanFormatString = "#,##0.00"
-        Me.tbxName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanText
+        Me.tbxName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxName2.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxName2.EvrovanProzentAusgabeAktivieren = False
         Me.tbxName2.EvrovanProzentText = "0,00000"
@@ -261,7 +261,7 @@ Partial Class KopfDaten
         Me.tbxName1.EvrovanDataBoundProzentBox = False
         Me.tbxName1.EvrovanFormatEnabled = False
         Me.tbxName1.EvrovanFormatString = "#,##0.00"
-        Me.tbxName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanText
+        Me.tbxName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxName1.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxName1.EvrovanProzentAusgabeAktivieren = False
         Me.tbxName1.EvrovanProzentText = "0,00000"
@@ -295,7 +295,7 @@ Partial Class KopfDaten
         Me.tbxAusgegführteArbeiten.EvrovanDataBoundProzentBox = False
         Me.tbxAusgegführteArbeiten.EvrovanFormatEnabled = False
         Me.tbxAusgegführteArbeiten.EvrovanFormatString = "#,##0.00"
-        Me.tbxAusgegführteArbeiten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanText
+        Me.tbxAusgegführteArbeiten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxAusgegführteArbeiten.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxAusgegführteArbeiten.EvrovanProzentAusgabeAktivieren = False
         Me.tbxAusgegführteArbeiten.EvrovanProzentText = "0,00000"
@@ -363,7 +363,7 @@ Partial Class KopfDaten
         Me.tbxAuszuführendeArbeiten.EvrovanDataBoundProzentBox = False
         Me.tbxAuszuführendeArbeiten.EvrovanFormatEnabled = False
         Me.tbxAuszuführendeArbeiten.EvrovanFormatString = "#,##0.00"
-        Me.tbxAuszuführendeArbeiten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanText
+        Me.tbxAuszuführendeArbeiten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxAuszuführendeArbeiten.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxAuszuführendeArbeiten.EvrovanProzentAusgabeAktivieren = False
         Me.tbxAuszuführendeArbeiten.EvrovanProzentText = "0,00000"
@@ -399,7 +399,7 @@ Partial Class KopfDaten
         Me.tbxZeitspanne.EvrovanDataBoundProzentBox = False
         Me.tbxZeitspanne.EvrovanFormatEnabled = False
         Me.tbxZeitspanne.EvrovanFormatString = "#,##0.00"
-        Me.tbxZeitspanne.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanText
+        Me.tbxZeitspanne.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxZeitspanne.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxZeitspanne.EvrovanProzentAusgabeAktivieren = False
         Me.tbxZeitspanne.EvrovanProzentText = "0,00000"
@@ -424,7 +424,7 @@ Partial Class KopfDaten
         Me.tbxZeit.EvrovanDataBoundProzentBox = False
         Me.tbxZeit.EvrovanFormatEnabled = False
         Me.tbxZeit.EvrovanFormatString = "#,##0.00"
-        Me.tbxZeit.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanText
+        Me.tbxZeit.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.tbxZeit.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxZeit.EvrovanProzentAusgabeAktivieren = False
         Me.tbxZeit.EvrovanProzentText = "0,00000"

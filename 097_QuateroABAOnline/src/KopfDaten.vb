@@ -243,10 +243,10 @@ Public Class KopfDaten
                 Dim Speichern As Boolean = True
                 If MitFrage = True Then
                     Speichern = (EvrovanMsgBox.Show("Auftragsdaten wurden geändert", _
-                                       EvrovanMsgBoxStyle.Ja_Nein_Buttons, _
+                                       EvrovanMsgBoxStyle.ButtonYesNo, _
                                        "geänderte Daten speichern", _
                                        "nicht speichern", _
-                                       "Änderungen") = EvrovanMsgBoxResult.Ja)
+                                       "Änderungen") = EvrovanMsgBoxResult.EvrovanYes)
                 End If
                 ' If the user declines, m_AuftragsdatenWurdenGeändert stays True. The next call
                 ' without MitFrage, for example on Leave, then saves the data anyway.

@@ -124,7 +124,7 @@ Partial Class Stundenzettel
         Me.btnSuchen.Location = New System.Drawing.Point(300, 14)
         Me.btnSuchen.Name = "btnSuchen"
         Me.btnSuchen.Size = New System.Drawing.Size(26, 24)
-        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Large
+        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnSuchen.EvrovanClickOnEnter = False
         Me.btnSuchen.EvrovanImageKey = "Suchen"
         Me.btnSuchen.TabIndex = 71
@@ -180,7 +180,7 @@ Partial Class Stundenzettel
         Me.btnExcel.Location = New System.Drawing.Point(12, 473)
         Me.btnExcel.Name = "btnExcel"
         Me.btnExcel.Size = New System.Drawing.Size(105, 32)
-        Me.btnExcel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Extralarge
+        Me.btnExcel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnExcel.EvrovanClickOnEnter = False
         Me.btnExcel.EvrovanImageKey = "Excel"
         Me.btnExcel.TabIndex = 69
@@ -196,7 +196,7 @@ Partial Class Stundenzettel
         Me.btn_Drucken.Location = New System.Drawing.Point(918, 473)
         Me.btn_Drucken.Name = "btn_Drucken"
         Me.btn_Drucken.Size = New System.Drawing.Size(105, 32)
-        Me.btn_Drucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Extralarge
+        Me.btn_Drucken.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btn_Drucken.EvrovanClickOnEnter = False
         Me.btn_Drucken.EvrovanImageKey = "Drucken"
         Me.btn_Drucken.TabIndex = 67
@@ -212,7 +212,7 @@ Partial Class Stundenzettel
         Me.btn_Vorschau.Location = New System.Drawing.Point(812, 473)
         Me.btn_Vorschau.Name = "btn_Vorschau"
         Me.btn_Vorschau.Size = New System.Drawing.Size(105, 32)
-        Me.btn_Vorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Extralarge
+        Me.btn_Vorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btn_Vorschau.EvrovanClickOnEnter = False
         Me.btn_Vorschau.EvrovanImageKey = "Vorschau"
         Me.btn_Vorschau.TabIndex = 68
@@ -287,7 +287,7 @@ Partial Class Stundenzettel
         Me.grdStunden.EvrovanDGVDefaultColumns.Add(DataGridViewDefaultColumn14)
         Me.grdStunden.EvrovanDGVEditColumns = Nothing
         Me.grdStunden.EvrovanDGVRegistryKey = "WEB_StundenZettel"
-        Me.grdStunden.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Personal
+        Me.grdStunden.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdStunden.EvrovanDGVStyle = True
         Me.grdStunden.TabIndex = 71
         '
@@ -313,7 +313,7 @@ Partial Class Stundenzettel
         Me.btnPerMail.Location = New System.Drawing.Point(681, 473)
         Me.btnPerMail.Name = "btnPerMail"
         Me.btnPerMail.Size = New System.Drawing.Size(105, 32)
-        Me.btnPerMail.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Extralarge
+        Me.btnPerMail.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnPerMail.EvrovanClickOnEnter = False
         Me.btnPerMail.EvrovanImageKey = "Outlook"
         Me.btnPerMail.TabIndex = 73

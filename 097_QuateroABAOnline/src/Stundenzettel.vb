@@ -24,7 +24,7 @@ Public Class Stundenzettel
             VonDat = Now.Date
             BisDat = Now.Date
         End If
-        Dim RA As New RegieAuftrag
+        Dim RA As New RegieDaten.RegieAuftrag
         Dim dt As DataTable
         dt = RA.GetStundenZettelDt(VonDat, BisDat, Monteur)
         Return dt
@@ -107,42 +107,42 @@ Public Class Stundenzettel
         Dim ExFrmtColl As New ExcelConFeldFormatCollection
         If ex.CheckExcel = True Then
             Dim ExFrmtObjekt As ExcelConFeldFormat
-            ExFrmtObjekt = New ExcelConFeldFormat("MonteurName", "", UtilDatentyp.String)
+            ExFrmtObjekt = New ExcelConFeldFormat("MonteurName", "", UtilDatentyp.TypString)
             ExFrmtColl.Add(ExFrmtObjekt)
-            ExFrmtObjekt = New ExcelConFeldFormat("Von", "", UtilDatentyp.DatumKurz)
+            ExFrmtObjekt = New ExcelConFeldFormat("Von", "", UtilDatentyp.TypDate)
             ExFrmtColl.Add(ExFrmtObjekt)
-            ExFrmtObjekt = New ExcelConFeldFormat("Bis", "", UtilDatentyp.DatumKurz)
+            ExFrmtObjekt = New ExcelConFeldFormat("Bis", "", UtilDatentyp.TypDate)
             ExFrmtColl.Add(ExFrmtObjekt)
-            ExFrmtObjekt = New ExcelConFeldFormat("Dauer", "", UtilDatentyp.Währung)
+            ExFrmtObjekt = New ExcelConFeldFormat("Dauer", "", UtilDatentyp.TypDouble)
             ExFrmtColl.Add(ExFrmtObjekt)
-            ExFrmtObjekt = New ExcelConFeldFormat("Dauer_Stunden", "", UtilDatentyp.Währung)
+            ExFrmtObjekt = New ExcelConFeldFormat("Dauer_Stunden", "", UtilDatentyp.TypDouble)
             ExFrmtColl.Add(ExFrmtObjekt)
-            ExFrmtObjekt = New ExcelConFeldFormat("Bemerkung", "", UtilDatentyp.String)
+            ExFrmtObjekt = New ExcelConFeldFormat("Bemerkung", "", UtilDatentyp.TypString)
             ExFrmtColl.Add(ExFrmtObjekt)
-            ExFrmtObjekt = New ExcelConFeldFormat("DurchzuführendeArbeiten", "", UtilDatentyp.String)
+            ExFrmtObjekt = New ExcelConFeldFormat("DurchzuführendeArbeiten", "", UtilDatentyp.TypString)
             ExFrmtColl.Add(ExFrmtObjekt)
-            ExFrmtObjekt = New ExcelConFeldFormat("DurchgeführteArbeiten", "", UtilDatentyp.String)
+            ExFrmtObjekt = New ExcelConFeldFormat("DurchgeführteArbeiten", "", UtilDatentyp.TypString)
             ExFrmtColl.Add(ExFrmtObjekt)
-            ExFrmtObjekt = New ExcelConFeldFormat("B_KundenNummer", "", UtilDatentyp.String)
+            ExFrmtObjekt = New ExcelConFeldFormat("B_KundenNummer", "", UtilDatentyp.TypString)
             ExFrmtColl.Add(ExFrmtObjekt)
-            ExFrmtObjekt = New ExcelConFeldFormat("B_Suchname", "", UtilDatentyp.String)
+            ExFrmtObjekt = New ExcelConFeldFormat("B_Suchname", "", UtilDatentyp.TypString)
             ExFrmtColl.Add(ExFrmtObjekt)
-            ExFrmtObjekt = New ExcelConFeldFormat("B_Strasse", "", UtilDatentyp.String)
+            ExFrmtObjekt = New ExcelConFeldFormat("B_Strasse", "", UtilDatentyp.TypString)
             ExFrmtColl.Add(ExFrmtObjekt)
-            ExFrmtObjekt = New ExcelConFeldFormat("B_Ort", "", UtilDatentyp.String)
+            ExFrmtObjekt = New ExcelConFeldFormat("B_Ort", "", UtilDatentyp.TypString)
             ExFrmtColl.Add(ExFrmtObjekt)
-            ExFrmtObjekt = New ExcelConFeldFormat("MitarbeiterEmail", "", UtilDatentyp.String)
+            ExFrmtObjekt = New ExcelConFeldFormat("MitarbeiterEmail", "", UtilDatentyp.TypString)
             ExFrmtColl.Add(ExFrmtObjekt)
-            ExFrmtObjekt = New ExcelConFeldFormat("Kostenstelle", "", UtilDatentyp.String)
+            ExFrmtObjekt = New ExcelConFeldFormat("Kostenstelle", "", UtilDatentyp.TypString)
             ExFrmtColl.Add(ExFrmtObjekt)
-        ExFrmtObjekt = New ExcelConFeldFormat("Vorgang", "", UtilDatentyp.String)
+        ExFrmtObjekt = New ExcelConFeldFormat("Vorgang", "", UtilDatentyp.TypString)
         ExFrmtColl.Add(ExFrmtObjekt)
 
         ex.FeldFormatColl = ExFrmtColl
             ex.NewWorkbook()
             ' The names of the columns hidden in the grid are handed to the export, together with
             ' the bound table.
-            ex.InvisibleColsColl = Me.grdStunden.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.DisplayNamesCollection)
+            ex.InvisibleColsColl = Me.grdStunden.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.HeaderText)
             ex.Export(CType(Me.grdStunden.DataSource, DataTable), True)
             ex.Show()
         End If
@@ -150,11 +150,11 @@ Public Class Stundenzettel
     End Sub
 
     Private Sub Vorschau_Click(sender As System.Object, e As System.EventArgs) Handles btn_Vorschau.Click
-        Me.Druckstart(quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Bildschirm)
+        Me.Druckstart(quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau)
     End Sub
 
     Private Sub Drucken_Click(sender As System.Object, e As System.EventArgs) Handles btn_Drucken.Click
-        Me.Druckstart(quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucker)
+        Me.Druckstart(quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken)
     End Sub
     Private Sub Druckstart(ByVal Ausgabe As quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus)
         Dim dr As New DruckenListen
@@ -174,7 +174,7 @@ Public Class Stundenzettel
         dr.Ausgabe = Ausgabe
         ' The address is looked up for the fitter in the combo box within the fitter address
         ' group, so that fitter's number is used even when the box is checked.
-        Dim OA = NZ(RegieAuftrag.SqlConnector.DLookUp("email", "Adressen", "Nummer=" & Me.cbxMonteur.SelectedValue & " AND Gruppe=" & AdrGruppe.Monteur))
+        Dim OA = NZ(RegieDaten.RegieAuftrag.SqlConnector.DLookUp("email", "Adressen", "Nummer=" & Me.cbxMonteur.SelectedValue & " AND Gruppe=" & AdrGruppe.Personal))
         dr.Emailadresse = OA
         dr.ABA_OnlineStundenZettel_Drucken()
     End Sub
@@ -217,9 +217,9 @@ Public Class Stundenzettel
         ' A timesheet goes by e-mail only for one fitter, so the send is refused while all fitters
         ' are chosen.
         If Me.chkAlleMonteure.Checked = True Then
-            EvrovanMsgBox.Show("Bitte wählen Sie nur einen Monteur.", EvrovanMsgBoxStyle.Information)
+            EvrovanMsgBox.Show("Bitte wählen Sie nur einen Monteur.", EvrovanMsgBoxStyle.PictureInformation)
         Else
-            Me.Druckstart(quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.PerEmail)
+            Me.Druckstart(quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.PDFExportUndMail)
         End If
     End Sub
 

@@ -76,7 +76,7 @@ Partial Class TabellenBearbeitenAllgemein
         Me.grdTabelle.EvrovanDGVColsNotInvisible = Nothing
         Me.grdTabelle.EvrovanDGVEditColumns = Nothing
         Me.grdTabelle.EvrovanDGVRegistryKey = ""
-        Me.grdTabelle.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.User
+        Me.grdTabelle.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdTabelle.TabIndex = 28
         '
         'btnSpeichern

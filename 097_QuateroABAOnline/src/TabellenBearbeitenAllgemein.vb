@@ -19,7 +19,7 @@ Public Class TabellenBearbeitenAllgemein
         Try
             Dim strSql As String = "SELECT * FROM " & TabellenName & ""
             If Not (UtilString.IsStringLeer(Sortierung)) Then strSql &= " ORDER BY " & Sortierung
-            SqlRe = RegieAuftrag.SqlConnector.GetDataEdit(strSql)
+            SqlRe = RegieDaten.RegieAuftrag.SqlConnector.GetDataEdit(strSql)
 
             BSTabelle.DataSource = SqlRe.DataTable
             grdTabelle.DataSource = BSTabelle.DataSource

@@ -212,7 +212,7 @@ Partial Class Warenkorb
         Me.tbxSuchBegriffLokal.EvrovanDataBoundProzentBox = False
         Me.tbxSuchBegriffLokal.EvrovanFormatEnabled = False
         Me.tbxSuchBegriffLokal.EvrovanFormatString = "#,##0.00"
-        Me.tbxSuchBegriffLokal.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.typNum
+        Me.tbxSuchBegriffLokal.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxSuchBegriffLokal.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxSuchBegriffLokal.EvrovanOnFocusTextSelected = False
         Me.tbxSuchBegriffLokal.EvrovanProzentAusgabeAktivieren = False
@@ -237,7 +237,7 @@ Partial Class Warenkorb
         Me.tbxSuchBegriffWEB.EvrovanDataBoundProzentBox = False
         Me.tbxSuchBegriffWEB.EvrovanFormatEnabled = False
         Me.tbxSuchBegriffWEB.EvrovanFormatString = "#,##0.00"
-        Me.tbxSuchBegriffWEB.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.typNum
+        Me.tbxSuchBegriffWEB.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxSuchBegriffWEB.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxSuchBegriffWEB.EvrovanOnFocusTextSelected = False
         Me.tbxSuchBegriffWEB.EvrovanProzentAusgabeAktivieren = False
@@ -255,7 +255,7 @@ Partial Class Warenkorb
         Me.btnSucheLöschen_lokal.Location = New System.Drawing.Point(454, 4)
         Me.btnSucheLöschen_lokal.Name = "btnSucheLöschen_lokal"
         Me.btnSucheLöschen_lokal.Size = New System.Drawing.Size(26, 24)
-        Me.btnSucheLöschen_lokal.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SmallToolbar
+        Me.btnSucheLöschen_lokal.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSucheLöschen_lokal.EvrovanClickOnEnter = False
         Me.btnSucheLöschen_lokal.EvrovanImageKey = "Loeschen"
         Me.btnSucheLöschen_lokal.TabIndex = 75
@@ -269,7 +269,7 @@ Partial Class Warenkorb
         Me.btnAnlegen_Local.Location = New System.Drawing.Point(6, 357)
         Me.btnAnlegen_Local.Name = "btnAnlegen_Local"
         Me.btnAnlegen_Local.Size = New System.Drawing.Size(26, 24)
-        Me.btnAnlegen_Local.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SmallToolbar
+        Me.btnAnlegen_Local.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAnlegen_Local.EvrovanClickOnEnter = False
         Me.btnAnlegen_Local.EvrovanImageKey = "Plus"
         Me.btnAnlegen_Local.TabIndex = 68
@@ -283,7 +283,7 @@ Partial Class Warenkorb
         Me.btnSucheLöschen_WEB.Location = New System.Drawing.Point(575, 4)
         Me.btnSucheLöschen_WEB.Name = "btnSucheLöschen_WEB"
         Me.btnSucheLöschen_WEB.Size = New System.Drawing.Size(26, 24)
-        Me.btnSucheLöschen_WEB.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SmallToolbar
+        Me.btnSucheLöschen_WEB.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSucheLöschen_WEB.EvrovanClickOnEnter = False
         Me.btnSucheLöschen_WEB.EvrovanImageKey = "Loeschen"
         Me.btnSucheLöschen_WEB.TabIndex = 76
@@ -297,7 +297,7 @@ Partial Class Warenkorb
         Me.btnLöschen_WEB.Location = New System.Drawing.Point(7, 357)
         Me.btnLöschen_WEB.Name = "btnLöschen_WEB"
         Me.btnLöschen_WEB.Size = New System.Drawing.Size(26, 24)
-        Me.btnLöschen_WEB.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SmallToolbar
+        Me.btnLöschen_WEB.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnLöschen_WEB.EvrovanClickOnEnter = False
         Me.btnLöschen_WEB.EvrovanImageKey = "Minus"
         Me.btnLöschen_WEB.TabIndex = 69
@@ -312,7 +312,7 @@ Partial Class Warenkorb
         Me.btnInfoRegie.Location = New System.Drawing.Point(483, 5)
         Me.btnInfoRegie.Name = "btnInfoRegie"
         Me.btnInfoRegie.Size = New System.Drawing.Size(26, 24)
-        Me.btnInfoRegie.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SmallToolbar
+        Me.btnInfoRegie.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnInfoRegie.EvrovanClickOnEnter = False
         Me.btnInfoRegie.EvrovanImageKey = "Bericht"
         Me.btnInfoRegie.TabIndex = 76
@@ -353,7 +353,7 @@ Partial Class Warenkorb
         Me.tbxStatusZeile.EvrovanDataBoundProzentBox = False
         Me.tbxStatusZeile.EvrovanFormatEnabled = False
         Me.tbxStatusZeile.EvrovanFormatString = "#,##0.00"
-        Me.tbxStatusZeile.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.typNum
+        Me.tbxStatusZeile.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxStatusZeile.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxStatusZeile.EvrovanOnFocusTextSelected = False
         Me.tbxStatusZeile.EvrovanProzentAusgabeAktivieren = False
@@ -416,7 +416,7 @@ Partial Class Warenkorb
         Me.splitWarenkorb.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.splitWarenkorb.EvrovanSCPanel2MinSize = 25
         Me.splitWarenkorb.EvrovanSCSplitterRegistryKey = "ABA_Online_Abgleich_Warenkorb_Splitter"
-        Me.splitWarenkorb.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.typeDefault
+        Me.splitWarenkorb.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.splitWarenkorb.EvrovanSplitterLineEnabled = True
         Me.splitWarenkorb.TabIndex = 13
         '
@@ -465,7 +465,7 @@ Partial Class Warenkorb
         Me.grdAufträge.EvrovanDGVColsNotInvisible = Nothing
         Me.grdAufträge.EvrovanDGVEditColumns = Nothing
         Me.grdAufträge.EvrovanDGVRegistryKey = "ABA_Online_grdAufträge_Warenkorb"
-        Me.grdAufträge.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.typeColumnWidthsPositionDefaultValues
+        Me.grdAufträge.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.grdAufträge.EvrovanDGVStyle = True
         Me.grdAufträge.TabIndex = 25
         '
@@ -703,7 +703,7 @@ Partial Class Warenkorb
         Me.grdAufträgeErhalten.EvrovanDGVColsNotInvisible = Nothing
         Me.grdAufträgeErhalten.EvrovanDGVEditColumns = Nothing
         Me.grdAufträgeErhalten.EvrovanDGVRegistryKey = "ABA_Online_grdAufträgeErhalten _Warenkorb"
-        Me.grdAufträgeErhalten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.typeColumnWidthsPositionDefaultValues
+        Me.grdAufträgeErhalten.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.grdAufträgeErhalten.EvrovanDGVStyle = True
         Me.grdAufträgeErhalten.TabIndex = 26
         '
@@ -840,7 +840,7 @@ Partial Class Warenkorb
         Me.btnSortABA.Location = New System.Drawing.Point(140, 0)
         Me.btnSortABA.Name = "btnSortABA"
         Me.btnSortABA.Size = New System.Drawing.Size(26, 24)
-        Me.btnSortABA.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SmallToolbar
+        Me.btnSortABA.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSortABA.EvrovanClickOnEnter = False
         Me.btnSortABA.EvrovanImageKey = "PfeilNachUnten"
         Me.btnSortABA.TabIndex = 27
@@ -871,7 +871,7 @@ Partial Class Warenkorb
         Me.tbxHistorie.EvrovanDataBoundProzentBox = False
         Me.tbxHistorie.EvrovanFormatEnabled = False
         Me.tbxHistorie.EvrovanFormatString = "#,##0.00"
-        Me.tbxHistorie.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.typNum
+        Me.tbxHistorie.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxHistorie.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxHistorie.EvrovanOnFocusTextSelected = False
         Me.tbxHistorie.EvrovanProzentAusgabeAktivieren = False
@@ -1010,7 +1010,7 @@ Partial Class Warenkorb
         Me.grdWarenkorb.EvrovanDGVDefaultColumns.Add(DataGridViewCellStyle20)
         Me.grdWarenkorb.EvrovanDGVEditColumns = Nothing
         Me.grdWarenkorb.EvrovanDGVRegistryKey = "ABA_Online_grdWarenkorb_Abgleich"
-        Me.grdWarenkorb.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.typeColumnWidthsPositionDefaultValues
+        Me.grdWarenkorb.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.grdWarenkorb.TabIndex = 12
         '
         'col_WEB_Verarbeiten
@@ -1215,7 +1215,7 @@ Partial Class Warenkorb
         Me.btnSortWEB.Location = New System.Drawing.Point(269, 3)
         Me.btnSortWEB.Name = "btnSortWEB"
         Me.btnSortWEB.Size = New System.Drawing.Size(26, 24)
-        Me.btnSortWEB.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.SmallToolbar
+        Me.btnSortWEB.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSortWEB.EvrovanClickOnEnter = False
         Me.btnSortWEB.EvrovanImageKey = "PfeilNachUnten"
         Me.btnSortWEB.TabIndex = 28
@@ -1508,7 +1508,7 @@ Partial Class Warenkorb
         Me.Name = "Warenkorb"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.typeDefault
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.splitWarenkorb.Panel1.ResumeLayout(False)
         Me.splitWarenkorb.Panel1.PerformLayout()
         Me.splitWarenkorb.Panel2.ResumeLayout(False)

@@ -155,7 +155,7 @@ Partial Public Class Warenkorb
     Private VorgangGewechselt As Boolean
     Private VorgangGewechselt_lokal As Boolean
 
-    Private MaskenModus As eMaskenModus
+    Private MaskenModus As MaskenStatus
 
     Private m_ProgrammModus As eProgModus
     Friend WithEvents col_WEB_Arbeit_Telefon As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -47,7 +47,7 @@ Public Class Warenkorb_WeitereDaten
 
         ' m_Warenkorb is Nothing when the form is built with the parameterless constructor, and
         ' the hint then stays visible.
-        If Me.m_Warenkorb IsNot Nothing AndAlso Me.m_Warenkorb.m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.Slippach Then
+        If Me.m_Warenkorb IsNot Nothing AndAlso Me.m_Warenkorb.m_Standort = WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.Notebook Then
             Me.lblHinweis.Visible = False
         End If
     End Sub

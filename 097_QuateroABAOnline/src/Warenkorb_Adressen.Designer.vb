@@ -103,7 +103,7 @@ Partial Class Warenkorb_Adressen
         Me.grdGeräte.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn3)
         Me.grdGeräte.EvrovanDGVEditColumns = Nothing
         Me.grdGeräte.EvrovanDGVRegistryKey = "KT_ABA_GeräteManager"
-        Me.grdGeräte.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Aus
+        Me.grdGeräte.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdGeräte.EvrovanDGVStyle = True
         Me.grdGeräte.TabIndex = 1
         '
@@ -215,7 +215,7 @@ Partial Class Warenkorb_Adressen
         Me.grdPDA_Adressen.EvrovanDGVColsNotInvisible = Nothing
         Me.grdPDA_Adressen.EvrovanDGVEditColumns = Nothing
         Me.grdPDA_Adressen.EvrovanDGVRegistryKey = "grdABA_Mobile_Adressen"
-        Me.grdPDA_Adressen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Aus
+        Me.grdPDA_Adressen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdPDA_Adressen.EvrovanDGVStyle = True
         Me.grdPDA_Adressen.TabIndex = 0
         '
@@ -237,7 +237,7 @@ Partial Class Warenkorb_Adressen
         Me.btnLöschen.Location = New System.Drawing.Point(40, 367)
         Me.btnLöschen.Name = "btnLöschen"
         Me.btnLöschen.Size = New System.Drawing.Size(26, 24)
-        Me.btnLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnLöschen.EvrovanClickOnEnter = False
         Me.btnLöschen.EvrovanImageKey = "Minus"
         Me.btnLöschen.TabIndex = 67
@@ -250,7 +250,7 @@ Partial Class Warenkorb_Adressen
         Me.btnAnlegen.Location = New System.Drawing.Point(8, 367)
         Me.btnAnlegen.Name = "btnAnlegen"
         Me.btnAnlegen.Size = New System.Drawing.Size(26, 24)
-        Me.btnAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAnlegen.EvrovanClickOnEnter = False
         Me.btnAnlegen.EvrovanImageKey = "Plus"
         Me.btnAnlegen.TabIndex = 66
@@ -341,7 +341,7 @@ Partial Class Warenkorb_Adressen
         Me.Name = "Warenkorb_Adressen"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.Aus
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         CType(Me.grdGeräte, System.ComponentModel.ISupportInitialize).EndInit()
         Me.splitGeräteContainer.Panel1.ResumeLayout(False)
         Me.splitGeräteContainer.Panel2.ResumeLayout(False)

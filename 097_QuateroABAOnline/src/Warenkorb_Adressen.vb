@@ -95,7 +95,7 @@ Public Class Warenkorb_Adressen
     Private Sub grdGeräteSetzen()
         grdGeräte.AutoGenerateColumns = False
         drpMonteurBesetzen()
-        grdGeräte.DataSource = RegieAuftrag.SqlConnector.GetData("SELECT * FROM MobileGeräte Order By Nummer")
+        grdGeräte.DataSource = RegieDaten.RegieAuftrag.SqlConnector.GetData("SELECT * FROM MobileGeräte Order By Nummer")
         If grdGeräte.Rows.Count > 0 Then
             grdGeräte.Rows(0).Selected = True
             grdGeräteWerteLesen(0)
@@ -110,7 +110,7 @@ Public Class Warenkorb_Adressen
 
         ' PDA_Nummer is an Int32, so the concatenated filter always holds only digits and an
         ' optional minus sign.
-        SqlReAdressen = RegieAuftrag.SqlConnector.GetDataEdit("SELECT * FROM Adressen_Mobile_View WHERE PDA_Nummer=" & CStr(PDA_Nummer))
+        SqlReAdressen = RegieDaten.RegieAuftrag.SqlConnector.GetDataEdit("SELECT * FROM Adressen_Mobile_View WHERE PDA_Nummer=" & CStr(PDA_Nummer))
 
         BSAdressen.DataSource = SqlReAdressen.DataTable
         bNavAdressen.BindingSource = BSAdressen
@@ -126,16 +126,16 @@ Public Class Warenkorb_Adressen
         Dim ZA As Int32
         ' Only rows marked Auswahl = 1 under this computer's id count, so other workstations'
         ' selections never mix in.
-        ZA = RegieAuftrag.SqlConnector.DCount("Auswahl", "AdrAuswahlStapel", "RechnerId = '" & RegieAuftrag.SqlConnector.GetSqlComputerId & "'" & _
+        ZA = RegieDaten.RegieAuftrag.SqlConnector.DCount("Auswahl", "AdrAuswahlStapel", "RechnerId = '" & RegieDaten.RegieAuftrag.SqlConnector.GetSqlComputerId & "'" & _
                 " AND Auswahl = 1")
 
         If UtilInt.NumLeer(ZA) Then
             EvrovanMsgBox.Show("Es wurden keine Adressen ausgewählt", _
-                        Basis.Forms.EvrovanMsgBoxStyle.OkOnly)
+                        Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly)
             Exit Sub
         End If
         Dim AdrGruppe As Int32 = 1
-        Dim ZK As Int32 = RegieAuftrag.SqlConnector.DCount("AdressID", "Adressen", "Gruppe = '" & AdrGruppe & "'")
+        Dim ZK As Int32 = RegieDaten.RegieAuftrag.SqlConnector.DCount("AdressID", "Adressen", "Gruppe = '" & AdrGruppe & "'")
         ' Confirmation is asked only when the selection count equals the number of addresses in
         ' Gruppe 1; any answer other than 6 cancels.
         If ZA = ZK Then
@@ -148,8 +148,8 @@ Public Class Warenkorb_Adressen
         End If
 
         Dim DT As DataTable
-        DT = RegieAuftrag.SqlConnector.GetData("Select Nummer,Gruppe FROM AdrAuswahlStapel WHERE RechnerID='" & _
-                        RegieAuftrag.SqlConnector.GetSqlComputerId & "' AND Auswahl=1")
+        DT = RegieDaten.RegieAuftrag.SqlConnector.GetData("Select Nummer,Gruppe FROM AdrAuswahlStapel WHERE RechnerID='" & _
+                        RegieDaten.RegieAuftrag.SqlConnector.GetSqlComputerId & "' AND Auswahl=1")
 
         ' One PDA_LINK is reused; intKey, AdrGruppe and DatenAufPDA are overwritten before each
         ' SchreibenKunden. CInt and CShort throw on DBNull or values out of range.
@@ -169,7 +169,7 @@ Public Class Warenkorb_Adressen
                             CType(10000, Basis.Forms.EvrovanMsgBoxStyle))
             grdGeräte.Focus()
         Else
-            Dim FrmAdrAusw As New Warenkorb_Adressen_Auswahl(Quatero.Adressen.AdrGruppe.Kunde)
+            Dim FrmAdrAusw As New Warenkorb_Adressen_Auswahl(Quatero.Adressen.Allgemein.AdrGruppe.Kunde)
             FrmAdrAusw.ShowDialog()
             ' Runs after the dialog closes whatever its result, and takes whatever is marked in
             ' AdrAuswahlStapel for this computer.

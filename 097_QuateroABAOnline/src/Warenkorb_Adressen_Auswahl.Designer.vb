@@ -48,7 +48,7 @@ Partial Class Warenkorb_Adressen_Auswahl
         Me.btnAbbrechen.Location = New System.Drawing.Point(543, 439)
         Me.btnAbbrechen.Name = "btnAbbrechen"
         Me.btnAbbrechen.Size = New System.Drawing.Size(105, 32)
-        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.groß_32Weit_30Hoch
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnAbbrechen.EvrovanClickOnEnter = False
         Me.btnAbbrechen.EvrovanImageKey = ""
         Me.btnAbbrechen.TabIndex = 73
@@ -63,7 +63,7 @@ Partial Class Warenkorb_Adressen_Auswahl
         Me.btnÜbernehmen.Location = New System.Drawing.Point(432, 439)
         Me.btnÜbernehmen.Name = "btnÜbernehmen"
         Me.btnÜbernehmen.Size = New System.Drawing.Size(105, 32)
-        Me.btnÜbernehmen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.groß_32Weit_30Hoch
+        Me.btnÜbernehmen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.GroßerButton
         Me.btnÜbernehmen.EvrovanClickOnEnter = False
         Me.btnÜbernehmen.EvrovanImageKey = "OK"
         Me.btnÜbernehmen.TabIndex = 74

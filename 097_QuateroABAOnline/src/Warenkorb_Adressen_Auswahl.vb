@@ -27,7 +27,7 @@ Public Class Warenkorb_Adressen_Auswahl
         FormHolderEingrenzung.SubForm = Nothing
         ' Removes this computer's earlier selection; quotes in the computer ID are doubled to keep
         ' the SQL literal intact.
-        RegieAuftrag.SqlConnector.RunSql("DELETE FROM AdrAuswahlStapel WHERE RechnerID='" & Replace(RegieAuftrag.SqlConnector.GetSqlComputerId, "'", "''") & "'")
+        RegieDaten.RegieAuftrag.SqlConnector.RunSql("DELETE FROM AdrAuswahlStapel WHERE RechnerID='" & Replace(RegieDaten.RegieAuftrag.SqlConnector.GetSqlComputerId, "'", "''") & "'")
         ShowForm(New AdrStapelOption(CInt(m_AdrGruppe), AdrStapelListeFunkAuswahl.AdressenSuchen))
     End Sub
     Public Sub New(ByVal FürAdrGruppe As AdrGruppe)
@@ -51,7 +51,7 @@ Public Class Warenkorb_Adressen_Auswahl
 
     Private Sub btnAbbrechen_Click(sender As Object, e As EventArgs) Handles btnAbbrechen.Click
         ' Cancel deletes this computer's selection rows, so nothing picked here is kept.
-        RegieAuftrag.SqlConnector.RunSql("DELETE FROM AdrAuswahlStapel WHERE RechnerID='" & Replace(RegieAuftrag.SqlConnector.GetSqlComputerId, "'", "''") & "'")
+        RegieDaten.RegieAuftrag.SqlConnector.RunSql("DELETE FROM AdrAuswahlStapel WHERE RechnerID='" & Replace(RegieDaten.RegieAuftrag.SqlConnector.GetSqlComputerId, "'", "''") & "'")
         Me.Close()
     End Sub
 End Class

@@ -125,7 +125,7 @@ Partial Class Warenkorb_Artikel
         Me.grdPDA_Artikel.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn5)
         Me.grdPDA_Artikel.EvrovanDGVEditColumns = Nothing
         Me.grdPDA_Artikel.EvrovanDGVRegistryKey = "Warenkorb_Stammdaten_Artikel"
-        Me.grdPDA_Artikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NoSave
+        Me.grdPDA_Artikel.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdPDA_Artikel.EvrovanDGVStyle = True
         Me.grdPDA_Artikel.TabIndex = 0
         '
@@ -235,7 +235,7 @@ Partial Class Warenkorb_Artikel
         Me.splitGeräteContainer.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.splitGeräteContainer.EvrovanSCPanel2MinSize = 25
         Me.splitGeräteContainer.EvrovanSCSplitterRegistryKey = Nothing
-        Me.splitGeräteContainer.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.NoSave
+        Me.splitGeräteContainer.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.splitGeräteContainer.TabIndex = 69
         '
         'grdGeräte
@@ -269,7 +269,7 @@ Partial Class Warenkorb_Artikel
         Me.grdGeräte.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn13)
         Me.grdGeräte.EvrovanDGVEditColumns = Nothing
         Me.grdGeräte.EvrovanDGVRegistryKey = "KT_ABA_GeräteManager"
-        Me.grdGeräte.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NoSave
+        Me.grdGeräte.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdGeräte.EvrovanDGVStyle = True
         Me.grdGeräte.TabIndex = 1
         '
@@ -351,7 +351,7 @@ Partial Class Warenkorb_Artikel
         Me.btnLöschen.Location = New System.Drawing.Point(34, 604)
         Me.btnLöschen.Name = "btnLöschen"
         Me.btnLöschen.Size = New System.Drawing.Size(26, 24)
-        Me.btnLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.verkleinert
+        Me.btnLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnLöschen.EvrovanClickOnEnter = False
         Me.btnLöschen.EvrovanImageKey = "Minus"
         Me.btnLöschen.TabIndex = 67
@@ -364,7 +364,7 @@ Partial Class Warenkorb_Artikel
         Me.btnAnlegen.Location = New System.Drawing.Point(2, 604)
         Me.btnAnlegen.Name = "btnAnlegen"
         Me.btnAnlegen.Size = New System.Drawing.Size(26, 24)
-        Me.btnAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.verkleinert
+        Me.btnAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAnlegen.EvrovanClickOnEnter = False
         Me.btnAnlegen.EvrovanImageKey = "Plus"
         Me.btnAnlegen.TabIndex = 66
@@ -378,7 +378,7 @@ Partial Class Warenkorb_Artikel
         Me.Name = "Warenkorb_Artikel"
         Me.EvrovanFormBackupLeft = -142
         Me.EvrovanFormBackupTop = -306
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.NoSave
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         CType(Me.grdPDA_Artikel, System.ComponentModel.ISupportInitialize).EndInit()
         Me.splitGeräteContainer.Panel1.ResumeLayout(False)
         Me.splitGeräteContainer.Panel2.ResumeLayout(False)

@@ -38,7 +38,7 @@ Public Class Warenkorb_Artikel
     ' */
     Private Sub Init()
         ' The hint appears every time the form is constructed, before the form itself is shown.
-        EvrovanMsgBox.Show("Bitte wählen Sie mit Hilfe der Artikelsuche die Artikel, die Sie übertragen möchten.", EvrovanMsgBoxStyle.Info, "Heinweis zur Artikelzusammenstellung", "", "Artikel_Mobile_Finden", "SuchenHinweis")
+        EvrovanMsgBox.Show("Bitte wählen Sie mit Hilfe der Artikelsuche die Artikel, die Sie übertragen möchten.", EvrovanMsgBoxStyle.PictureInformation, "Heinweis zur Artikelzusammenstellung", "", "Artikel_Mobile_Finden", "SuchenHinweis")
         Me.splitGeräteContainer.Panel1Collapsed = True
         PDA_Nummer = -1
         grdPDA_ArtikelSetzen()
@@ -54,10 +54,10 @@ Public Class Warenkorb_Artikel
         Me.grdPDA_Artikel.AutoGenerateColumns = False
         ' Only rows with a non-empty BestellNr and HKZ are listed. isnull makes NULL count as
         ' empty, so articles missing either value never reach the grid.
-        SqlReArtikel = RegieAuftrag.SqlConnector.GetDataEdit("SELECT * FROM Artikel_Mobile_View WHERE PDA_Nummer=" & PDA_Nummer & " AND isnull(BestellNr,'')<>'' AND isnull(HKZ,'')<>''")
+        SqlReArtikel = RegieDaten.RegieAuftrag.SqlConnector.GetDataEdit("SELECT * FROM Artikel_Mobile_View WHERE PDA_Nummer=" & PDA_Nummer & " AND isnull(BestellNr,'')<>'' AND isnull(HKZ,'')<>''")
         BSArtikel.DataSource = SqlReArtikel.DataTable
         Me.bNavArtikel.BindingSource = BSArtikel
-        Me.grdPDA_Artikel.SetColumnFormat("col_Brutto", EvrovanDataGridViewColumnFormat.Zahl_2StellenNachKommaUndWährung)
+        Me.grdPDA_Artikel.SetColumnFormat("col_Brutto", EvrovanDataGridViewColumnFormat.Betrag)
         ' The grid binds to the DataTable, while the navigator's "{0} Sätze" count comes from
         ' BSArtikel over that same table.
         Me.grdPDA_Artikel.DataSource = BSArtikel.DataSource
@@ -65,7 +65,7 @@ Public Class Warenkorb_Artikel
 
     Private Sub UgsDatenInPDALinkSchreiben()
 
-        Dim sqlcmd As SqlClient.SqlCommand = RegieAuftrag.SqlConnector.CreateSqlCommand
+        Dim sqlcmd As SqlClient.SqlCommand = RegieDaten.RegieAuftrag.SqlConnector.CreateSqlCommand
         ' Every ArtikelUGS row for this ProgID with a nonzero Uebernehmen is transferred. Nothing
         ' here resets that flag.
         sqlcmd.CommandText = "Select Nummer FROM ArtikelUGS WHERE ProgID=@ProgID AND Uebernehmen<>0"
@@ -73,7 +73,7 @@ Public Class Warenkorb_Artikel
 
         ' 300 seconds, five minutes, for this read.
         sqlcmd.CommandTimeout = 300
-        Dim UgsTabelle As DataTable = RegieAuftrag.SqlConnector.GetData(sqlcmd)
+        Dim UgsTabelle As DataTable = RegieDaten.RegieAuftrag.SqlConnector.GetData(sqlcmd)
 
         ' One PDA_LINK for the current device is reused. intKey and DatenAufPDA are overwritten
         ' before each write. An empty result writes nothing, but the grid still reloads.
@@ -135,7 +135,7 @@ Public Class Warenkorb_Artikel
     Private Sub grdGeräteSetzen()
         Me.grdGeräte.AutoGenerateColumns = False
         drpMonteurBesetzen()
-        Me.grdGeräte.DataSource = RegieAuftrag.SqlConnector.GetData("SELECT * FROM MobileGeräte Order By Nummer")
+        Me.grdGeräte.DataSource = RegieDaten.RegieAuftrag.SqlConnector.GetData("SELECT * FROM MobileGeräte Order By Nummer")
 
         If Me.grdGeräte.Rows.Count > 0 Then
             Me.grdGeräte.Rows(0).Selected = True
@@ -146,7 +146,7 @@ Public Class Warenkorb_Artikel
     End Sub
 
     Private Sub ArtikelAnlegen()
-        Dim PDA_ArtRecord As Artikel.Suchen.Artikel_Suchen
+        Dim PDA_ArtRecord As Artikel.Artikel_Suchen
         If UtilInt.NumLeer(PDA_Nummer) Then
             EvrovanMsgBox.Show("Bitte wählen Sie zuerst ein Mobiles Gerät auf der linken Seite des Bildschirms aus")
             Me.grdGeräte.Focus()
@@ -154,7 +154,7 @@ Public Class Warenkorb_Artikel
             ' The dialog's result is not checked. Whatever is flagged in ArtikelUGS is written
             ' after it closes, even when the search is cancelled.
             Me.Cursor = Cursors.WaitCursor
-            PDA_ArtRecord = New Artikel.Suchen.Artikel_Suchen(True, ArtikelSuche.AufrufModul.PDA, "", "", False)
+            PDA_ArtRecord = New Artikel.Artikel_Suchen(True, ArtikelSuche.AufrufModul.Regie, "", "", False)
             PDA_ArtRecord.ShowDialog()
             ' The wait cursor is set again so it shows during the database write after the dialog.
             Me.Cursor = Cursors.WaitCursor
@@ -184,11 +184,11 @@ Public Class Warenkorb_Artikel
         Dim r As DataGridViewRow
         Dim PDALink As New RegieDaten.PDA_LINK(PDA_Nummer)
         ' nur Dieses löschen oder alle
-        Select Case EvrovanMsgBox.Show("Möchten Sie nur die selektierten oder alle Artikel entfernen", EvrovanMsgBoxStyle.YesNoCancel, "selektierte Artikel entfernen", "alle Artikel entfernen", "Artikel entfernen")
-            Case EvrovanMsgBoxResult.Cancel
+        Select Case EvrovanMsgBox.Show("Möchten Sie nur die selektierten oder alle Artikel entfernen", EvrovanMsgBoxStyle.ButtonYesNoCustum, "selektierte Artikel entfernen", "alle Artikel entfernen", "Artikel entfernen")
+            Case EvrovanMsgBoxResult.EvrovanCancel
                 'nichts tun. 
                 Exit Sub
-            Case EvrovanMsgBoxResult.Yes
+            Case EvrovanMsgBoxResult.EvrovanYes
                 'nur diesen Löschen.
                 For Each r In Me.grdPDA_Artikel.SelectedRows
                     m_intKey = CInt(r.Cells("intKey").Value)
@@ -214,7 +214,7 @@ Public Class Warenkorb_Artikel
     End Sub
 
     Protected Sub popUp_Artikel_Einfügen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If EvrovanMsgBox.Show("Möchten Sie alle Artikel von Gerät:" & m_KopierenVonGerät.ToString & " kopieren", EvrovanMsgBoxStyle.YesNo, "Artikel kopieren", "Abbrechen", "Artikel von Geräten kopieren") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Möchten Sie alle Artikel von Gerät:" & m_KopierenVonGerät.ToString & " kopieren", EvrovanMsgBoxStyle.ButtonYesNo, "Artikel kopieren", "Abbrechen", "Artikel von Geräten kopieren") = EvrovanMsgBoxResult.EvrovanYes Then
             Dim PDALink As New RegieDaten.PDA_LINK(PDA_Nummer)
 
             PDALink.KopiereArtikel(m_KopierenVonGerät)

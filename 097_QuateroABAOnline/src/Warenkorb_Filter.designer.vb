@@ -209,7 +209,7 @@ Partial Class Warenkorb_Filter
         Me.btnFilterAnwenden.Location = New System.Drawing.Point(229, 246)
         Me.btnFilterAnwenden.Name = "btnFilterAnwenden"
         Me.btnFilterAnwenden.Size = New System.Drawing.Size(105, 32)
-        Me.btnFilterAnwenden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Param
+        Me.btnFilterAnwenden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnFilterAnwenden.EvrovanClickOnEnter = False
         Me.btnFilterAnwenden.EvrovanImageKey = Nothing
         Me.btnFilterAnwenden.TabIndex = 0
@@ -223,7 +223,7 @@ Partial Class Warenkorb_Filter
         Me.btnAbbrechen.Location = New System.Drawing.Point(340, 246)
         Me.btnAbbrechen.Name = "btnAbbrechen"
         Me.btnAbbrechen.Size = New System.Drawing.Size(105, 32)
-        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Param
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAbbrechen.EvrovanClickOnEnter = False
         Me.btnAbbrechen.EvrovanImageKey = Nothing
         Me.btnAbbrechen.TabIndex = 1

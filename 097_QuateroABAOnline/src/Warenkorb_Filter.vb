@@ -12,9 +12,9 @@ Partial Public Class Warenkorb_Filter
     Private Sub ÜberschriftSetzen()
 
         ' For any other data location the designer title is kept.
-        If m_FilterFür = RegieAuftrag.DatenStandOrt.StandOrtLokal Then
+        If m_FilterFür = RegieDaten.RegieAuftrag.DatenStandOrt.Lokal Then
             Me.Text = "Lokale Aufträge filtern"
-        ElseIf m_FilterFür = RegieAuftrag.DatenStandOrt.SyncWebService Then
+        ElseIf m_FilterFür = RegieDaten.RegieAuftrag.DatenStandOrt.WEB Then
             Me.Text = "Internet Aufträge filtern"
         End If
 
@@ -32,11 +32,11 @@ Partial Public Class Warenkorb_Filter
 
 #Region "METHODEN"
     Private m_FilterCallBack As delFilterSetzen
-    Private m_FilterFür As RegieAuftrag.DatenStandOrt
+    Private m_FilterFür As RegieDaten.RegieAuftrag.DatenStandOrt
     Private m_cls_ctrls As New ControlsBesetzen
     Private BeimStart As Boolean = True
 
-    Public Sub New(ByVal FilterCallBack As delFilterSetzen, ByVal FilterArt As RegieAuftrag.DatenStandOrt)
+    Public Sub New(ByVal FilterCallBack As delFilterSetzen, ByVal FilterArt As RegieDaten.RegieAuftrag.DatenStandOrt)
         MyBase.New()
 
         InitializeComponent()
@@ -85,7 +85,7 @@ Partial Public Class Warenkorb_Filter
 
             ' Local orders are filtered by their appointment date (Termin), web orders by their
             ' last change (LetzteAenderung).
-            If m_FilterFür = RegieAuftrag.DatenStandOrt.StandOrtLokal Then
+            If m_FilterFür = RegieDaten.RegieAuftrag.DatenStandOrt.Lokal Then
                 strRtn += " AND Termin>=cast('" & dtmVon.ToString & "' as datetime) AND Termin<=cast('" & dtmBis.ToString & "' as datetime)"
             Else
                 strRtn += " AND LetzteAenderung>=cast('" & dtmVon.ToString & "' as datetime) AND LetzteAenderung<=cast('" & dtmBis.ToString & "' as datetime)"
@@ -96,7 +96,7 @@ Partial Public Class Warenkorb_Filter
         If Not Me.chk_AlleMonteur.Checked Then
             ' Local orders store the fitter as AngestelltenNr and web orders as FuerMitarbeiterNr.
             ' Both take the selected value, or 0 if nothing is selected.
-            If m_FilterFür = RegieAuftrag.DatenStandOrt.StandOrtLokal Then
+            If m_FilterFür = RegieDaten.RegieAuftrag.DatenStandOrt.Lokal Then
                 'MonteurNummer
                 strRtn += " AND AngestelltenNr=" & UtilInt.NZ(Me.cbxMitarbeiter.SelectedValue)
             Else
@@ -113,7 +113,7 @@ Partial Public Class Warenkorb_Filter
         End If
 
         '4. Status
-        If m_FilterFür = RegieAuftrag.DatenStandOrt.SyncWebService Then
+        If m_FilterFür = RegieDaten.RegieAuftrag.DatenStandOrt.WEB Then
             ' Status is filtered only for web orders. A value of 0 adds no condition, so all
             ' statuses match.
             StatusTyp = UtilInt.NZ(Me.cbxStatus.SelectedValue)
@@ -146,7 +146,7 @@ Partial Public Class Warenkorb_Filter
             Me.cbxMitarbeiter.Text = ""
             Me.cbxMitarbeiter.Enabled = False
         Else
-            If m_FilterFür = RegieAuftrag.DatenStandOrt.StandOrtLokal Then
+            If m_FilterFür = RegieDaten.RegieAuftrag.DatenStandOrt.Lokal Then
                 ' The list is filled only when the "all" box is cleared. Local orders list
                 ' fitters, web orders list mobile devices.
                 Me.m_cls_ctrls.drpMonteurSetzen(Me.cbxMitarbeiter)
@@ -188,10 +188,10 @@ Partial Public Class Warenkorb_Filter
         If Not Me.BeimStart Then
 
 
-            If (m_FilterFür = RegieAuftrag.DatenStandOrt.StandOrtLokal) Then
+            If (m_FilterFür = RegieDaten.RegieAuftrag.DatenStandOrt.Lokal) Then
                 Dim cls_Auftrag As New RegieDaten.RegieAuftrag
                 Me.lblAnzahlAufträge.Text = cls_Auftrag.AnzahlAufträgeErmitteln(FilterBasteln)
-            ElseIf m_FilterFür = RegieAuftrag.DatenStandOrt.SyncWebService Then
+            ElseIf m_FilterFür = RegieDaten.RegieAuftrag.DatenStandOrt.WEB Then
 
                 Dim cls_WarenKorb As New EvrovanWarenKorb.AuftragsListe
                 cls_WarenKorb.FilterFürAuftragsliste = FilterBasteln()

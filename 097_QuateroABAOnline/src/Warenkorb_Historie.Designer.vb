@@ -62,7 +62,7 @@ Partial Class Warenkorb_Historie
         Me.grdWarenkorb.EvrovanDGVColsNotInvisible = Nothing
         Me.grdWarenkorb.EvrovanDGVEditColumns = Nothing
         Me.grdWarenkorb.EvrovanDGVRegistryKey = "EvrovanForm_grdWarenkorb_Historie"
-        Me.grdWarenkorb.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Keine
+        Me.grdWarenkorb.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdWarenkorb.TabIndex = 13
         '
         'bNavWarenkorb
@@ -117,7 +117,7 @@ Partial Class Warenkorb_Historie
         Me.btnSortWEB.Location = New System.Drawing.Point(316, 1)
         Me.btnSortWEB.Name = "btnSortWEB"
         Me.btnSortWEB.Size = New System.Drawing.Size(26, 24)
-        Me.btnSortWEB.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.btnSortWEB.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSortWEB.EvrovanClickOnEnter = False
         Me.btnSortWEB.EvrovanImageKey = "PfeilNachUnten"
         Me.btnSortWEB.TabIndex = 30

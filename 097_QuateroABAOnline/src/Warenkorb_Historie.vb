@@ -31,7 +31,7 @@ Public Class Warenkorb_Historie
 #Region "Controls Besetzen"
 
     Private Sub drpStatusBesetzen()
-        Form_Funktionen.drpStatusBesetzen(grdWarenkorb, "col_WEB_Status", WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.Restaufträge)
+        Form_Funktionen.drpStatusBesetzen(grdWarenkorb, "col_WEB_Status", WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.Offen)
     End Sub
 
     Private Sub drpSortierungSetzen()
@@ -128,9 +128,9 @@ Public Class Warenkorb_Historie
     End Sub
 
     Private Sub popUp_Filter_WEB_click()
-        Dim Filter As New Warenkorb_Filter(AddressOf grdWeb_Filtern, DatenStandOrt.Restaufträge)
+        Dim Filter As New Warenkorb_Filter(AddressOf grdWeb_Filtern, RegieDaten.RegieAuftrag.DatenStandOrt.WEB)
 
-        Filter.StartusAnzeigenAb = WebService.TelbeNia.NotebookAbgleich.StatusTyp.Rechnung
+        Filter.StartusAnzeigenAb = WebService.TelbeNia.NotebookAbgleich.StatusTyp.LeistungErbracht
 
         Filter.StatusAnzeigeUpdate()
 
@@ -160,7 +160,7 @@ Public Class Warenkorb_Historie
 
         m_Warenkorb.StatusAnzeigen("Aufträge vom quatero Webservice abrufen", False)
 
-        Dim wk As New EvrovanWarenKorb(WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.Aufträge)
+        Dim wk As New EvrovanWarenKorb(WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.Alle)
 
         Dim wkAufträge As New EvrovanWarenKorb.AuftragsListe(wk)
 
@@ -172,13 +172,13 @@ Public Class Warenkorb_Historie
         drpStatusBesetzen()
 
         ' wird in der Hist nur ausgelesen - deshalb immer alle Stati abrufen
-        strFilter = strFilter & " AND Status >" & WebService.TelbeNia.NotebookAbgleich.StatusTyp.NotebookÜbertragen
+        strFilter = strFilter & " AND Status >" & WebService.TelbeNia.NotebookAbgleich.StatusTyp.Neu
 
         Debug.Print("grdWarenkorbSetzen in Historie  -> dann AuftragsListeAbrufen")
 
         ' The status limit is left to strFilter alone, so the list itself must not narrow by
         ' status again.
-        wkAufträge.StatusTyp = WebService.TelbeNia.NotebookAbgleich.StatusTyp.AllesAnzeigen
+        wkAufträge.StatusTyp = WebService.TelbeNia.NotebookAbgleich.StatusTyp.Alle
 
         m_grdWarenkorbSQLRe = wkAufträge.AuftragsListeAbrufen(strFilter, True, False, False)
 

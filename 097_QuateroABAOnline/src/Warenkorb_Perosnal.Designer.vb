@@ -102,7 +102,7 @@ Partial Class Warenkorb_Perosnal
         Me.grdGeräte.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn3)
         Me.grdGeräte.EvrovanDGVEditColumns = Nothing
         Me.grdGeräte.EvrovanDGVRegistryKey = "KT_ABA_GeräteManager"
-        Me.grdGeräte.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Invisible
+        Me.grdGeräte.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdGeräte.EvrovanDGVStyle = True
         Me.grdGeräte.TabIndex = 1
         '
@@ -160,7 +160,7 @@ Partial Class Warenkorb_Perosnal
         Me.splitGeräteContainer.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.splitGeräteContainer.EvrovanSCPanel2MinSize = 25
         Me.splitGeräteContainer.EvrovanSCSplitterRegistryKey = "split_Mobile_grdAdr"
-        Me.splitGeräteContainer.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.Location
+        Me.splitGeräteContainer.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.splitGeräteContainer.TabIndex = 70
         '
         'bNavAdressen
@@ -214,7 +214,7 @@ Partial Class Warenkorb_Perosnal
         Me.grdPDA_Adressen.EvrovanDGVColsNotInvisible = Nothing
         Me.grdPDA_Adressen.EvrovanDGVEditColumns = Nothing
         Me.grdPDA_Adressen.EvrovanDGVRegistryKey = "grdABA_Mobile_Personal"
-        Me.grdPDA_Adressen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Invisible
+        Me.grdPDA_Adressen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdPDA_Adressen.EvrovanDGVStyle = True
         Me.grdPDA_Adressen.TabIndex = 0
         '
@@ -306,7 +306,7 @@ Partial Class Warenkorb_Perosnal
         Me.btnLöschen.Location = New System.Drawing.Point(40, 367)
         Me.btnLöschen.Name = "btnLöschen"
         Me.btnLöschen.Size = New System.Drawing.Size(26, 24)
-        Me.btnLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.[Default]
+        Me.btnLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnLöschen.EvrovanClickOnEnter = False
         Me.btnLöschen.EvrovanImageKey = "Minus"
         Me.btnLöschen.TabIndex = 67
@@ -319,7 +319,7 @@ Partial Class Warenkorb_Perosnal
         Me.btnAnlegen.Location = New System.Drawing.Point(8, 367)
         Me.btnAnlegen.Name = "btnAnlegen"
         Me.btnAnlegen.Size = New System.Drawing.Size(26, 24)
-        Me.btnAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.[Default]
+        Me.btnAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAnlegen.EvrovanClickOnEnter = False
         Me.btnAnlegen.EvrovanImageKey = "Plus"
         Me.btnAnlegen.TabIndex = 66
@@ -333,7 +333,7 @@ Partial Class Warenkorb_Perosnal
         Me.Name = "Warenkorb_Perosnal"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.Invisible
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         CType(Me.grdGeräte, System.ComponentModel.ISupportInitialize).EndInit()
         Me.splitGeräteContainer.Panel1.ResumeLayout(False)
         Me.splitGeräteContainer.Panel2.ResumeLayout(False)

@@ -26,7 +26,7 @@ Public Class Warenkorb_Perosnal : Inherits Quatero.Basis.Forms.EvrovanForm
 
     Private Sub Init()
         Basis.Forms.EvrovanMsgBox.Show("Bitte wählen Sie das Peronal aus, welches Sie übertragen möchten.", _
-        Basis.Forms.EvrovanMsgBoxStyle.Information, "Heinweis zur Adressenzusammenstellung", , _
+        Basis.Forms.EvrovanMsgBoxStyle.PictureInformation, "Heinweis zur Adressenzusammenstellung", "", _
         "Adressen_Mobile_Finden", "SuchenHinweis")
         Me.splitGeräteContainer.Panel1Collapsed = True
         ' The list is loaded for device number -1 and the panel with the device grid stays
@@ -112,19 +112,19 @@ Public Class Warenkorb_Perosnal : Inherits Quatero.Basis.Forms.EvrovanForm
                     & "' AND Auswahl = 1")
 
         If Basis.Datentypen.UtilInt.NumLeer(CountAusgewählt) Then
-            Basis.Forms.EvrovanMsgBox.Show("Es wurden keine Adressen ausgewählt", Basis.Forms.EvrovanMsgBoxStyle.Exclamation)
+            Basis.Forms.EvrovanMsgBox.Show("Es wurden keine Adressen ausgewählt", Basis.Forms.EvrovanMsgBoxStyle.PictureExclamation)
             Exit Sub
         End If
-        Dim AdrGruppe As Adressen.AdrGruppe = 4
+        Dim AdrGruppe As Adressen.Allgemein.AdrGruppe = 4
         Dim CountInAdresse As Int32 = RegieDaten.RegieAuftrag.SqlConnector.DCount("AdressID", "Adressen", _
                    "Gruppe = '" & CStr(AdrGruppe) & "'")
         ' Asks for confirmation only when the selection equals the number of addresses in group 4;
         ' any answer but OK ends without writing.
         If CountAusgewählt = CountInAdresse Then
             If Basis.Forms.EvrovanMsgBox.Show("Alle Mitarbeiter " & CStr(CountInAdresse) & " übernehmen", _
-                            Basis.Forms.EvrovanMsgBoxStyle.YesNoCancelQuestion, _
+                            Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNoCustum, _
                             "Übernehmen", "Abbrechen", _
-                            "MobileAdressenSelektieren", "Auswahl") <> Basis.Forms.EvrovanMsgBoxResult.OK Then
+                            "MobileAdressenSelektieren", "Auswahl") <> Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then
                 Exit Sub
             End If
         End If
@@ -152,12 +152,12 @@ Public Class Warenkorb_Perosnal : Inherits Quatero.Basis.Forms.EvrovanForm
 
     Private Sub AdresseAnlegen()
         If Basis.Datentypen.UtilInt.NumLeer(PDA_Nummer) Then
-            Basis.Forms.EvrovanMsgBox.Show("Bitte wählen Sie zuerst ein Mobiles-Gerät auf der linken Seite des Bildschirms aus", Basis.Forms.EvrovanMsgBoxStyle.MediumImpact)
+            Basis.Forms.EvrovanMsgBox.Show("Bitte wählen Sie zuerst ein Mobiles-Gerät auf der linken Seite des Bildschirms aus", Basis.Forms.EvrovanMsgBoxStyle.PictureExclamation)
             Me.grdGeräte.Focus()
             Exit Sub
         End If
 
-        Dim frmWarenkorbAdressen_Auswahl As New Warenkorb_Adressen_Auswahl(Adressen.AdrGruppe.Mitarbeiter)
+        Dim frmWarenkorbAdressen_Auswahl As New Warenkorb_Adressen_Auswahl(Adressen.Allgemein.AdrGruppe.Personal)
         frmWarenkorbAdressen_Auswahl.ShowDialog()
         ' Runs however the dialog was closed; the selection count check then stops an empty
         ' selection.
@@ -178,7 +178,7 @@ Public Class Warenkorb_Perosnal : Inherits Quatero.Basis.Forms.EvrovanForm
         Dim PDALink As New RegieDaten.PDA_LINK(PDA_Nummer)
 
         Dim Wahl As Integer = CInt(Basis.Forms.EvrovanMsgBox.Show("Möchten Sie nur das selektierte oder das gesamte Personal entfernen",
-        Basis.Forms.EvrovanMsgBoxStyle.YesNoCancelQuestion, "selektiertes Personal entfernen",
+        Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNoCustum, "selektiertes Personal entfernen",
          "Personal komplett entfernen", "Personal aus Übergabe entfernen"))
         ' A result of 2 leaves the list unchanged, 6 removes only the selected rows, and any other
         ' result removes the whole list for this device.
@@ -210,9 +210,9 @@ Public Class Warenkorb_Perosnal : Inherits Quatero.Basis.Forms.EvrovanForm
     Protected Sub popUp_Adressen_Einfügen_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
         If Basis.Forms.EvrovanMsgBox.Show("Möchten Sie das gesamte Personal von Gerät:" + m_KopierenVonGerät.ToString + " kopieren",
-                                       Basis.Forms.EvrovanMsgBoxStyle.OKCancelQuestion,
+                                       Basis.Forms.EvrovanMsgBoxStyle.ButtonYesNo,
                                        "Personal kopieren",
-                                       "Abbrechen", "Personal von Geräten kopieren") <> Basis.Forms.EvrovanMsgBoxResult.OK Then Exit Sub
+                                       "Abbrechen", "Personal von Geräten kopieren") <> Basis.Forms.EvrovanMsgBoxResult.EvrovanYes Then Exit Sub
 
         Dim PDALink As New RegieDaten.PDA_LINK(PDA_Nummer)
         PDALink.KopierePersonal(Me.m_KopierenVonGerät)

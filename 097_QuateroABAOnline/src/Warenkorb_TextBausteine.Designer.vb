@@ -95,7 +95,7 @@ Partial Class Warenkorb_TextBausteine
         Me.grdGeräte.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn3)
         Me.grdGeräte.EvrovanDGVEditColumns = Nothing
         Me.grdGeräte.EvrovanDGVRegistryKey = "KT_ABA_GeräteManager"
-        Me.grdGeräte.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Keine
+        Me.grdGeräte.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdGeräte.EvrovanDGVStyle = True
         Me.grdGeräte.TabIndex = 1
         '
@@ -153,7 +153,7 @@ Partial Class Warenkorb_TextBausteine
         Me.splitGeräteContainer.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.splitGeräteContainer.EvrovanSCPanel2MinSize = 25
         Me.splitGeräteContainer.EvrovanSCSplitterRegistryKey = "split_Mobile_grdAdr"
-        Me.splitGeräteContainer.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SplitterDistance
+        Me.splitGeräteContainer.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.splitGeräteContainer.TabIndex = 70
         '
         'bNavTextbausteine
@@ -207,7 +207,7 @@ Partial Class Warenkorb_TextBausteine
         Me.grdPDA_Textbausteine.EvrovanDGVColsNotInvisible = Nothing
         Me.grdPDA_Textbausteine.EvrovanDGVEditColumns = Nothing
         Me.grdPDA_Textbausteine.EvrovanDGVRegistryKey = "grdABA_Mobile_Textbausteine"
-        Me.grdPDA_Textbausteine.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Keine
+        Me.grdPDA_Textbausteine.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdPDA_Textbausteine.EvrovanDGVStyle = True
         Me.grdPDA_Textbausteine.TabIndex = 0
         '
@@ -256,7 +256,7 @@ Partial Class Warenkorb_TextBausteine
         Me.btnLöschen.Location = New System.Drawing.Point(40, 367)
         Me.btnLöschen.Name = "btnLöschen"
         Me.btnLöschen.Size = New System.Drawing.Size(26, 24)
-        Me.btnLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnLöschen.EvrovanClickOnEnter = False
         Me.btnLöschen.EvrovanImageKey = "Minus"
         Me.btnLöschen.TabIndex = 67
@@ -269,7 +269,7 @@ Partial Class Warenkorb_TextBausteine
         Me.btnAnlegen.Location = New System.Drawing.Point(8, 367)
         Me.btnAnlegen.Name = "btnAnlegen"
         Me.btnAnlegen.Size = New System.Drawing.Size(26, 24)
-        Me.btnAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAnlegen.EvrovanClickOnEnter = False
         Me.btnAnlegen.EvrovanImageKey = "Plus"
         Me.btnAnlegen.TabIndex = 66
@@ -283,7 +283,7 @@ Partial Class Warenkorb_TextBausteine
         Me.Name = "Warenkorb_TextBausteine"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.Keine
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         CType(Me.grdGeräte, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.splitGeräteContainer, System.Windows.Forms.SplitContainer).Panel1.ResumeLayout(False)
         CType(Me.splitGeräteContainer, System.Windows.Forms.SplitContainer).Panel2.ResumeLayout(False)

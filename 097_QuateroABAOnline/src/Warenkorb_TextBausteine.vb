@@ -31,7 +31,7 @@ Public Class Warenkorb_TextBausteine
     '''Initialisieren
     '''</summary>
     Private Sub Init()
-        EvrovanMsgBox.Show("Bitte wählen Sie die Textbausteine aus, welche Sie übertragen möchten.", EvrovanMsgBoxStyle.Information, "Heinweis zur Textezusammenstellung", "", "Textbausteine_Mobile_Finden", "SuchenHinweis")
+        EvrovanMsgBox.Show("Bitte wählen Sie die Textbausteine aus, welche Sie übertragen möchten.", EvrovanMsgBoxStyle.PictureInformation, "Heinweis zur Textezusammenstellung", "", "Textbausteine_Mobile_Finden", "SuchenHinweis")
         ' The device list starts hidden, so the snippet grid fills the dialog.
         splitGeräteContainer.Panel1Collapsed = True
         ' Set before the first load because the query below filters on this number.
@@ -103,7 +103,7 @@ Public Class Warenkorb_TextBausteine
         drpMonteurBesetzen()
         ' AutoGenerateColumns is off, so only the designer columns are shown and extra table
         ' columns stay out of the grid.
-        grdGeräte.DataSource = RegieAuftrag.SqlConnector.GetData("SELECT * FROM MobileGeräte Order By Nummer")
+        grdGeräte.DataSource = RegieDaten.RegieAuftrag.SqlConnector.GetData("SELECT * FROM MobileGeräte Order By Nummer")
 
         If (grdGeräte.Rows.Count > 0) Then
             ' The first device is selected and read right after binding so the right side matches
@@ -123,7 +123,7 @@ Public Class Warenkorb_TextBausteine
         grdPDA_Textbausteine.AutoGenerateColumns = False
         ' The result depends on PDA_Nummer, so every change of device or snippets must reload
         ' here.
-        SqlReTextBausteine = RegieAuftrag.SqlConnector.GetDataEdit("SELECT * FROM Textbausteine_Mobile_View WHERE PDA_Nummer=" & PDA_Nummer)
+        SqlReTextBausteine = RegieDaten.RegieAuftrag.SqlConnector.GetDataEdit("SELECT * FROM Textbausteine_Mobile_View WHERE PDA_Nummer=" & PDA_Nummer)
         BSTextbausteine.DataSource = SqlReTextBausteine.DataTable
         ' The navigator's count label ("{0} Sätze") reads its row count from this BindingSource.
         bNavTextbausteine.BindingSource = BSTextbausteine
@@ -139,7 +139,7 @@ Public Class Warenkorb_TextBausteine
     Private Sub BausteinAnlegen()
         ' Blocks the selection dialog until a device number is set.
         If UtilInt.NumLeer(PDA_Nummer) Then
-            EvrovanMsgBox.Show("Bitte wählen Sie zuerst ein Mobiles Gerät auf der linken Seite des Bildschirms aus", EvrovanMsgBoxStyle.Exclamation)
+            EvrovanMsgBox.Show("Bitte wählen Sie zuerst ein Mobiles Gerät auf der linken Seite des Bildschirms aus", EvrovanMsgBoxStyle.PictureExclamation)
             grdGeräte.Focus()
         Else
             Dim dlgPDA_Textbausteine As New Warenkorb_Textbausteine_Auswahl(PDA_Nummer)
@@ -169,7 +169,7 @@ Public Class Warenkorb_TextBausteine
         Dim Result As Integer
 
         'Was soll gelöscht werden?
-        Result = EvrovanMsgBox.Show("Möchten Sie nur die selektierten oder alle Textbausteine entfernen", EvrovanMsgBoxStyle.YesNo, _
+        Result = EvrovanMsgBox.Show("Möchten Sie nur die selektierten oder alle Textbausteine entfernen", EvrovanMsgBoxStyle.ButtonYesNo, _
                                  "selektierten Baustein entfernen", "alle Bausteine entfernen", _
                                   "Textbaustein aus Übergabe entfernen")
         ' Cancel leaves all snippets in place.
@@ -211,8 +211,8 @@ Public Class Warenkorb_TextBausteine
    ''' </summary>
     Protected Sub popUp_Bausteine_Einfügen_Click(ByVal sender As Object, ByVal e As EventArgs)
         If EvrovanMsgBox.Show("Möchten Sie alle Textbausteine von Gerät:" + m_KopierenVonGerät.ToString + " kopieren",
-                           EvrovanMsgBoxStyle.YesNo + EvrovanMsgBoxStyle.Question, "Bausteine kopieren", "Abbrechen",
-                           "Bausteine von Geräten kopieren") = EvrovanMsgBoxResult.Yes Then
+                           EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.ButtonYesNo, "Bausteine kopieren", "Abbrechen",
+                           "Bausteine von Geräten kopieren") = EvrovanMsgBoxResult.EvrovanYes Then
 
             Dim pda As New PDA_LINK(PDA_Nummer)
             ' Copies from the stored device into the current PDA_Nummer.

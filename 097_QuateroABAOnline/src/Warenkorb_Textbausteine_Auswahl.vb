@@ -14,7 +14,7 @@ Public Class Warenkorb_Textbausteine_Auswahl
     Private Sub Warenkorb_Textbausteine_Auswahl_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         grdTextbausteineSetzen()
-        EvrovanMsgBox.Show("Markieren Sie die benötigten Textbausteine und klicken dann auf 'Übernehmen'", EvrovanMsgBoxStyle.Exclamation, "OK", "", "WarenTextB", "Übernehemen", "Textbausteine Auswahl")
+        EvrovanMsgBox.Show("Markieren Sie die benötigten Textbausteine und klicken dann auf 'Übernehmen'", EvrovanMsgBoxStyle.PictureExclamation, "OK", "", "WarenTextB", "Übernehemen", "Textbausteine Auswahl")
 
     End Sub
 
@@ -24,7 +24,7 @@ Public Class Warenkorb_Textbausteine_Auswahl
         ' Only the four designer columns are shown, matched by DataPropertyName, so any extra
         ' columns from SELECT * stay hidden.
         Me.grdTextbausteine.AutoGenerateColumns = False
-        SqlReTextbausteine = RegieAuftrag.SqlConnector.GetDataEdit("SELECT * FROM Textbausteine")
+        SqlReTextbausteine = RegieDaten.RegieAuftrag.SqlConnector.GetDataEdit("SELECT * FROM Textbausteine")
         Me.BSTextbausteine.DataSource = SqlReTextbausteine.DataTable
         Me.bNavTextBausteine.BindingSource = Me.BSTextbausteine
         Me.grdTextbausteine.DataSource = Me.BSTextbausteine.DataSource

@@ -37,7 +37,7 @@ Partial Class Warenkorb_WeitereDaten
         Me.tbxLogo.EvrovanDataBoundProzentBox = False
         Me.tbxLogo.EvrovanFormatEnabled = False
         Me.tbxLogo.EvrovanFormatString = "#,##0.00"
-        Me.tbxLogo.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.tbxLogo.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxLogo.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxLogo.EvrovanOnFocusTextSelected = False
         Me.tbxLogo.EvrovanProzentAusgabeAktivieren = False
@@ -53,7 +53,7 @@ Partial Class Warenkorb_WeitereDaten
         Me.tbxAgbs.EvrovanDataBoundProzentBox = False
         Me.tbxAgbs.EvrovanFormatEnabled = False
         Me.tbxAgbs.EvrovanFormatString = "#,##0.00"
-        Me.tbxAgbs.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimalzahl
+        Me.tbxAgbs.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.tbxAgbs.EvrovanOnFocusCursorOnTextEnd = False
         Me.tbxAgbs.EvrovanOnFocusTextSelected = False
         Me.tbxAgbs.EvrovanProzentAusgabeAktivieren = False
@@ -98,7 +98,7 @@ Partial Class Warenkorb_WeitereDaten
         Me.btnLogoSuchen.Location = New System.Drawing.Point(519, 69)
         Me.btnLogoSuchen.Name = "btnLogoSuchen"
         Me.btnLogoSuchen.Size = New System.Drawing.Size(26, 24)
-        Me.btnLogoSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnLogoSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnLogoSuchen.EvrovanClickOnEnter = False
         Me.btnLogoSuchen.EvrovanImageKey = "Suchen"
         Me.btnLogoSuchen.TabIndex = 52
@@ -110,7 +110,7 @@ Partial Class Warenkorb_WeitereDaten
         Me.btnAgbsSuchen.Location = New System.Drawing.Point(519, 43)
         Me.btnAgbsSuchen.Name = "btnAgbsSuchen"
         Me.btnAgbsSuchen.Size = New System.Drawing.Size(26, 24)
-        Me.btnAgbsSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein
+        Me.btnAgbsSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAgbsSuchen.EvrovanClickOnEnter = False
         Me.btnAgbsSuchen.EvrovanImageKey = "Suchen"
         Me.btnAgbsSuchen.TabIndex = 51

@@ -71,7 +71,7 @@ Partial Class frmStunden
         Me.grdStunden.EvrovanDGVColsNotInvisible = Nothing
         Me.grdStunden.EvrovanDGVEditColumns = Nothing
         Me.grdStunden.EvrovanDGVRegistryKey = "ABA_Online_Stunden"
-        Me.grdStunden.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.keine
+        Me.grdStunden.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdStunden.TabIndex = 0
         '
         'LfdNr
@@ -335,7 +335,7 @@ Partial Class frmStunden
         Me.StundenWeg.Location = New System.Drawing.Point(10, 431)
         Me.StundenWeg.Name = "StundenWeg"
         Me.StundenWeg.Size = New System.Drawing.Size(26, 24)
-        Me.StundenWeg.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.klein
+        Me.StundenWeg.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.StundenWeg.EvrovanClickOnEnter = False
         Me.StundenWeg.EvrovanImageKey = "Minus"
         Me.StundenWeg.TabIndex = 27

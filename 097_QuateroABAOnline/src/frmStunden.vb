@@ -101,7 +101,7 @@ Public Class frmStunden
 #End Region
 
    Private m_Typ As Quatero.WebService.TelbeNia.WarenkorbXML.ArbeitszeitTyp
-    Private m_StandOrt As AuftragsTyp
+    Private m_StandOrt As WebService.TelbeNia.NotebookAbgleich.AuftragsTyp
 
 #Region "Grid-Source"
    Private Sub grdStunden_MemVarSetzen()
@@ -127,7 +127,7 @@ Public Class frmStunden
       objStunden.Typ = 0
       ' Inserts a placeholder entry with Von = Bis = Now and Dauer 0, then reselects it by its new
       ' LfdNr.
-      objStunden.DatenSchreiben(RegieDaten.Stunden.Schreibart.Einfügen)
+      objStunden.DatenSchreiben(RegieDaten.Stunden.Schreibart.Anlegen)
       grdStundenSetzen(objStunden.LfdNr)
    End Sub
 
@@ -136,7 +136,7 @@ Public Class frmStunden
       If grdStunden IsNot Nothing Then
          grdStunden.Refresh()
          grdStunden.EndEdit()
-         If EvrovanMsgBox.Show("Möchten Sie alle markierten Stunden löschen", EvrovanMsgBoxStyle.Öffnen_nicht_öffnen, "Stunden löschen", "nicht löschen", "Stunden löschen") = EvrovanMsgBoxResult.Ja Then
+         If EvrovanMsgBox.Show("Möchten Sie alle markierten Stunden löschen", EvrovanMsgBoxStyle.ButtonYesNoCustum, "Stunden löschen", "nicht löschen", "Stunden löschen") = EvrovanMsgBoxResult.EvrovanYes Then
             For Each Zeile As DataGridViewRow In grdStunden.SelectedRows
                ' A row without an ID deletes by ID 0.
                Quatero.RegieDaten.RegieAuftrag.SqlConnector.RunSql("DELETE FROM KT_ABA_Online_Stunden WHERE ID=" & UtilInt.NZ(Zeile.Cells("ID").Value, 0))
@@ -158,7 +158,7 @@ Public Class frmStunden
             Try
                ' Rows without an ID are skipped. Only Von, Bis, Monteur and Dauer are written
                ' back, so a Typ changed in the grid is not saved here.
-               If NumLeer(Zeile.Cells("ID").Value) = False AndAlso IsStringLeer(VorgangNummer) = False Then
+               If UtilInt.NumLeer(Zeile.Cells("ID").Value) = False AndAlso IsStringLeer(VorgangNummer) = False Then
                   Dim objStundenupdate As New SqlShortUpdate("KT_ABA_Online_Stunden", "ID=" & UtilInt.NZ(Zeile.Cells("ID").Value, 0))
                   objStundenupdate.AddFeldWithValue("Von", Zeile.Cells("Von").Value)
                   objStundenupdate.AddFeldWithValue("Bis", Zeile.Cells("Bis").Value)
@@ -179,7 +179,7 @@ Public Class frmStunden
    Public Sub grdStundenSetzen(Optional ByVal aktLfdNr As Integer = 0)
       If IsStringLeer(VorgangNummer) = False AndAlso IsStringLeer(LfdNr_Termin_Auftrag) = False Then
 
-         Dim ControlsBesetzen As New Quatero.Regie_Utilities.ControlsBesetzen
+         Dim ControlsBesetzen As New ControlsBesetzen
          ControlsBesetzen.grdCmbxZeitTypBesetzen(CType(grdStunden.Columns("ZeitTyp"), DataGridViewComboBoxColumn), grdStunden)
          ControlsBesetzen.GrdStundenCombosSetzen(grdStunden)
          ControlsBesetzen.grdStundenSetzen(VorgangNummer, LfdNr_Termin_Auftrag, grdStunden, bNavStunden, aktLfdNr)
@@ -198,7 +198,7 @@ Public Class frmStunden
 
 #Region "Form"
 
-   Public Sub New(ByVal Vorgang As String, ByVal LfdNr_Termin As String, ByVal Monteur As Integer, ByVal Standort As AuftragsTyp)
+   Public Sub New(ByVal Vorgang As String, ByVal LfdNr_Termin As String, ByVal Monteur As Integer, ByVal Standort As WebService.TelbeNia.NotebookAbgleich.AuftragsTyp)
       ' This call is required by the Windows Form Designer.
       InitializeComponent()
      ' The values are stored here and only read in Load, so they have to be set before the form is
@@ -242,10 +242,10 @@ Handles MyBase.FormClosing
 
    Private Sub StundenAnlegen()
       If IsStringLeer(VorgangNummer) = True OrElse IsStringLeer(LfdNr_Termin_Auftrag) = True Then
-         EvrovanMsgBox.Show("Es wurde keine Vorgangs- / LfdNr-Nummer übergeben", EvrovanMsgBoxStyle.Information)
+         EvrovanMsgBox.Show("Es wurde keine Vorgangs- / LfdNr-Nummer übergeben", EvrovanMsgBoxStyle.PictureInformation)
       Else
-         If NumLeer(cbxMonteurZeit.SelectedValue) = True Then
-            EvrovanMsgBox.Show("Es wurde keine Monteur ausgewählt", EvrovanMsgBoxStyle.Information)
+         If UtilInt.NumLeer(cbxMonteurZeit.SelectedValue) = True Then
+            EvrovanMsgBox.Show("Es wurde keine Monteur ausgewählt", EvrovanMsgBoxStyle.PictureInformation)
             cbxMonteurZeit.Focus()
          Else
             'Bisherige Eingaben speichern
@@ -269,7 +269,7 @@ Handles MyBase.FormClosing
                objStunden.Pause = 0
                'Anfangs- und Endezeit in Minuten umrechnen
                objStunden.Dauer = DateDiff(DateInterval.Minute, objStunden.Von, objStunden.Bis)
-               objStunden.DatenSchreiben(RegieDaten.Stunden.Schreibart.Einfügen)
+               objStunden.DatenSchreiben(RegieDaten.Stunden.Schreibart.Anlegen)
                grdStundenSetzen()
 
          End If
@@ -298,7 +298,7 @@ Handles MyBase.FormClosing
    Private Sub frmStunden_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
       ' The date, times, fitter and entry buttons share this tag. They are switched off for
       ' AuswärtsLeistung.
-      FelderEnabledSetzen("btnZeit;", m_StandOrt <> AuftragsTyp.AuswärtsLeistung)
+      FelderEnabledSetzen("btnZeit;", m_StandOrt <> WebService.TelbeNia.NotebookAbgleich.AuftragsTyp.Montage)
    End Sub
 
 
@@ -309,7 +309,7 @@ Handles MyBase.FormClosing
 
     Private Sub cbxEnde_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxEnde.SelectionChangeCommitted
         If UtilDate.NZ(cbxEnde.SelectedValue) < UtilDate.NZ(cbxAnfang.SelectedValue) Then
-            EvrovanMsgBox.Show("Anfangszeit muss größer sein als Endezeit", EvrovanMsgBoxStyle.Nachricht10)
+            EvrovanMsgBox.Show("Anfangszeit muss größer sein als Endezeit", EvrovanMsgBoxStyle.ButtonOKOnly)
             cbxEnde.Focus()
         End If
     End Sub
