@@ -5895,3 +5895,101 @@ IF OBJECT_ID(N'dbo.System_ModuleUsers') IS NULL CREATE TABLE [dbo].[System_Modul
     [TransactionID] BIGINT NULL
 );
 GO
+
+-- 047 debtors (Quatero.Debitoren): the dunning settings per level (MahnEinstellungen), this
+-- computer's payment list, and the procedures of the payment run and of raising the dunning
+-- level. Invoice and fee bookings are stored negative, payments, discounts and reductions
+-- positive; the open amount is the negated sum of the bookings with OPBerechnung; the dunning
+-- level is the count of fee bookings (Mahngebühr, Betrag <= 0).
+IF OBJECT_ID(N'dbo.DebiVerw_Mahnung_Einstellung') IS NULL
+CREATE TABLE [dbo].[DebiVerw_Mahnung_Einstellung] (
+    [Mahnstufe] INT NOT NULL PRIMARY KEY, [Karenztage] INT NULL, [Gebuehren] FLOAT NULL, [Zinsen] FLOAT NULL)
+GO
+IF OBJECT_ID(N'dbo.DebiVerw_TempAuswahlErweitert') IS NULL
+CREATE TABLE [dbo].[DebiVerw_TempAuswahlErweitert] (
+    [Id] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] NVARCHAR(100) NOT NULL, [Auswahl] BIT NOT NULL DEFAULT (0),
+    [RechNr] NVARCHAR(10) NOT NULL, [Zahlbetrag] DECIMAL(18, 2) NULL, [SkontoEingabe] DECIMAL(18, 2) NULL,
+    [MinderungEingabe] DECIMAL(18, 2) NULL, [SicherheitEingabe] DECIMAL(18, 2) NULL, [OPBetrag] DECIMAL(18, 2) NULL,
+    [KdNr] INT NULL, [KdName] NVARCHAR(255) NULL, [VorgNr] NVARCHAR(10) NULL, [RechDatum] DATETIME NULL, [ZahlZiel] SMALLINT NULL,
+    [RechBetrag] DECIMAL(18, 2) NULL, [ZahlungBisher] DECIMAL(18, 2) NULL, [ZahlDatum] DATETIME NULL, [Mahngebühr] DECIMAL(18, 2) NULL,
+    [Mahnstufe] INT NULL, [Mahndatum] DATETIME NULL, [Mahnen] BIT NULL, [FälligAm] DATETIME NULL, [VertragBeginn] DATETIME NULL,
+    [VertragEnde] DATETIME NULL, [Bemerkung] NVARCHAR(MAX) NULL, [ExtBemerkung] NVARCHAR(MAX) NULL)
+GO
+-- The payment list of one computer (DebiVerwZahlung): the open invoices in the filter, each
+-- proposed for its whole open amount. Mahnfähige 1 dunnable, 2 not dunnable, 3 fees open; Mahnstufe
+-- -1 any level; Bankeinzug 1 with, 2 without direct debit.
+CREATE PROCEDURE [dbo].[GetDebitoren_ZahlungGefiltert] @VonKdNr int, @BisKdNr int, @VonKdName nvarchar(255), @BisKdName nvarchar(255),
+    @VonRechNr nvarchar(255), @BisRechNr nvarchar(255), @VonVorgNr nvarchar(255), @BisVorgNr nvarchar(255),
+    @VonRechDatum datetime, @BisRechDatum datetime, @VonZahlDatum datetime, @BisZahlDatum datetime,
+    @VonKonto nvarchar(50), @BisKonto nvarchar(50), @VonGegenkonto nvarchar(50), @BisGegenkonto nvarchar(50),
+    @Bankeinzug int, @Mahnfähige int, @Fällig bit, @BisFälligDatum datetime, @Mahnstufe int, @RechnerId nvarchar(100)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM DebiVerw_TempAuswahlErweitert WHERE RechnerId = @RechnerId
+    INSERT INTO DebiVerw_TempAuswahlErweitert (RechnerId, Auswahl, RechNr, Zahlbetrag, SkontoEingabe, MinderungEingabe, SicherheitEingabe,
+        OPBetrag, KdNr, KdName, VorgNr, RechDatum, ZahlZiel, RechBetrag, ZahlungBisher, ZahlDatum, Mahngebühr, Mahnstufe, Mahndatum,
+        Mahnen, FälligAm, Bemerkung, ExtBemerkung)
+    SELECT @RechnerId, 0, l.RechNr, l.OPBetrag, 0, 0, 0, l.OPBetrag, l.KdNr, l.KdName, l.VorgNr, l.RechDatum, l.Zahlungsziel, l.RechBetrag,
+        l.ZahlungBisher, l.ZahlDatum, l.Mahngebühr, l.Mahnstufe, l.Mahndatum, l.Mahnen, DATEADD(day, ISNULL(l.Zahlungsziel, 0), l.RechDatum), '', l.ExtBemerkung
+    FROM (SELECT r.*, (SELECT MIN(a.Name1) FROM Adressen a WHERE a.Nummer = r.KdNr AND a.Gruppe = 1) AS KdName,
+            -(SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.OPBerechnung = 1) AS OPBetrag,
+            -(SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan IN ('Schlussrechnung', 'Abschlagrechnung', 'Gutschrift')) AS RechBetrag,
+            (SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Zahlungseingang') AS ZahlungBisher,
+            (SELECT MAX(b.Datum) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Zahlungseingang') AS ZahlDatum,
+            -(SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Mahngebühr') AS Mahngebühr,
+            (SELECT COUNT(*) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Mahngebühr' AND b.Betrag <= 0) AS Mahnstufe,
+            (SELECT MAX(b.Datum) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Mahngebühr') AS Mahndatum
+          FROM DebiVerw_Rechnungen r) l
+    WHERE l.OPBetrag <> 0 AND l.KdNr BETWEEN @VonKdNr AND @BisKdNr
+      AND (@VonRechNr = '%' OR l.RechNr >= @VonRechNr) AND (@BisRechNr = '%' OR l.RechNr <= @BisRechNr)
+      AND (@VonVorgNr = '%' OR l.VorgNr >= @VonVorgNr) AND (@BisVorgNr = '%' OR l.VorgNr <= @BisVorgNr)
+      AND (@VonKdName = '%' OR l.KdName >= @VonKdName) AND (@BisKdName = '%' OR l.KdName <= @BisKdName)
+      AND (@VonKonto = '%' OR l.Konto >= @VonKonto) AND (@BisKonto = '%' OR l.Konto <= @BisKonto)
+      AND l.RechDatum BETWEEN @VonRechDatum AND @BisRechDatum
+      AND (@Bankeinzug = 0 OR (@Bankeinzug = 1 AND l.Bankeinzug = 1) OR (@Bankeinzug = 2 AND ISNULL(l.Bankeinzug, 0) = 0))
+      AND (@Mahnfähige = 0 OR (@Mahnfähige = 1 AND ISNULL(l.Mahnen, 1) = 1) OR (@Mahnfähige = 2 AND l.Mahnen = 0) OR (@Mahnfähige = 3 AND l.Mahngebühr > 0))
+      AND (@Fällig = 0 OR DATEADD(day, ISNULL(l.Zahlungsziel, 0), l.RechDatum) <= @BisFälligDatum)
+      AND (@Mahnstufe = -1 OR l.Mahnstufe = @Mahnstufe)
+    ORDER BY l.KdNr, l.RechNr
+END
+GO
+-- Books the selected rows of the payment list: payment, discount, reduction and security
+-- against their counter accounts, on the payment date; the booked rows leave the list.
+CREATE PROCEDURE [dbo].[Debitoren_ZahlungsausgangBuchen] @ZahlDatum datetime, @ZahlGegenKonto nvarchar(50), @SkontoGegenKonto nvarchar(50),
+    @MinderungGegenKonto nvarchar(50), @SicherheitGegenKonto nvarchar(50), @RechnerId nvarchar(100), @ZahlTyp int, @Konto nvarchar(255)
+AS
+BEGIN
+    SET NOCOUNT ON
+    INSERT INTO DebiVerw_Buchungen (RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+    SELECT RechNr, KdNr, VorgNr, @ZahlDatum, Zahlbetrag, @ZahlGegenKonto, 'Zahlungseingang', @Konto, 1, 0
+    FROM DebiVerw_TempAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(Zahlbetrag, 0) <> 0
+    INSERT INTO DebiVerw_Buchungen (RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+    SELECT RechNr, KdNr, VorgNr, @ZahlDatum, SkontoEingabe, @SkontoGegenKonto, 'Skonto', @Konto, 1, 0
+    FROM DebiVerw_TempAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(SkontoEingabe, 0) <> 0
+    INSERT INTO DebiVerw_Buchungen (RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+    SELECT RechNr, KdNr, VorgNr, @ZahlDatum, MinderungEingabe, @MinderungGegenKonto, 'Minderung', @Konto, 1, 0
+    FROM DebiVerw_TempAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(MinderungEingabe, 0) <> 0
+    INSERT INTO DebiVerw_Buchungen (RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+    SELECT RechNr, KdNr, VorgNr, @ZahlDatum, SicherheitEingabe, @SicherheitGegenKonto, 'Sicherheit', @Konto, 1, 0
+    FROM DebiVerw_TempAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(SicherheitEingabe, 0) <> 0
+    DELETE FROM DebiVerw_TempAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1
+END
+GO
+-- One dunning level more for an open invoice: a fee booking of the new fee (stored negative, so
+-- it is owed). Not raised past level 3, nor for an invoice with nothing open.
+CREATE PROCEDURE [dbo].[Debitoren_MahnstufeErhöhen] @RechNr nvarchar(10), @NeueMahngebühr float, @MahnstufeErhöht bit OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    SET @MahnstufeErhöht = 0
+    IF (SELECT COUNT(*) FROM DebiVerw_Buchungen WHERE RechNr = @RechNr AND KontoEvrovan = 'Mahngebühr' AND Betrag <= 0) < 3
+       AND (SELECT ISNULL(SUM(Betrag), 0) FROM DebiVerw_Buchungen WHERE RechNr = @RechNr AND OPBerechnung = 1) < 0
+    BEGIN
+        INSERT INTO DebiVerw_Buchungen (RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+        SELECT RechNr, KdNr, ISNULL(VorgNr, ''), GETDATE(), -ABS(ISNULL(@NeueMahngebühr, 0)), '', 'Mahngebühr', '', 1, 0
+        FROM DebiVerw_Rechnungen WHERE RechNr = @RechNr
+        SET @MahnstufeErhöht = 1
+    END
+END
+GO

@@ -1371,7 +1371,6 @@ Partial Public Class tblArtikel
             Me.columnArtikelident.AllowDBNull = false
             Me.columnArtikelident.ReadOnly = true
             Me.columnArtikelident.Unique = true
-            Me.columnZeitmarke.AllowDBNull = false
             Me.columnZeitmarke.ReadOnly = true
         End Sub
         
@@ -2378,7 +2377,11 @@ Partial Public Class tblArtikel
         
         Public Property Zeitmarke() As Byte()
             Get
-                Return CType(Me(Me.tableArtikel.ZeitmarkeColumn),Byte())
+                Try 
+                    Return CType(Me(Me.tableArtikel.ZeitmarkeColumn),Byte())
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
             End Get
             Set
                 Me(Me.tableArtikel.ZeitmarkeColumn) = value
@@ -3206,6 +3209,14 @@ Partial Public Class tblArtikel
         
         Public Sub SetArtikel_deaktivNull()
             Me(Me.tableArtikel.Artikel_deaktivColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IsZeitmarkeNull() As Boolean
+            Return Me.IsNull(Me.tableArtikel.ZeitmarkeColumn)
+        End Function
+        
+        Public Sub SetZeitmarkeNull()
+            Me(Me.tableArtikel.ZeitmarkeColumn) = System.Convert.DBNull
         End Sub
         
         Public Function IsWarengruppeGeliefertNull() As Boolean

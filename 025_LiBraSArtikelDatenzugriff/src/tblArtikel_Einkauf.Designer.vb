@@ -564,7 +564,6 @@ Partial Public Class tblArtikel_Einkauf
             Me.Constraints.Add(New System.Data.UniqueConstraint("Constraint1", New System.Data.DataColumn() {Me.columnArtikelident, Me.columnLieferantNr}, true))
             Me.columnArtikelident.AllowDBNull = false
             Me.columnLieferantNr.AllowDBNull = false
-            Me.columnZeitmarke.AllowDBNull = false
             Me.columnZeitmarke.ReadOnly = true
         End Sub
         
@@ -878,7 +877,11 @@ Partial Public Class tblArtikel_Einkauf
         
         Public Property Zeitmarke() As Byte()
             Get
-                Return CType(Me(Me.tableArtikel_Einkauf.ZeitmarkeColumn),Byte())
+                Try 
+                    Return CType(Me(Me.tableArtikel_Einkauf.ZeitmarkeColumn),Byte())
+                Catch e As System.InvalidCastException
+                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
+                End Try
             End Get
             Set
                 Me(Me.tableArtikel_Einkauf.ZeitmarkeColumn) = value
@@ -1092,6 +1095,14 @@ Partial Public Class tblArtikel_Einkauf
         
         Public Sub SetRabattNull()
             Me(Me.tableArtikel_Einkauf.RabattColumn) = System.Convert.DBNull
+        End Sub
+        
+        Public Function IsZeitmarkeNull() As Boolean
+            Return Me.IsNull(Me.tableArtikel_Einkauf.ZeitmarkeColumn)
+        End Function
+        
+        Public Sub SetZeitmarkeNull()
+            Me(Me.tableArtikel_Einkauf.ZeitmarkeColumn) = System.Convert.DBNull
         End Sub
         
         Public Function IsMitBestellNrBestellenNull() As Boolean

@@ -112,6 +112,19 @@ Public Class AdrConnect
     End Function
 
     ''' <summary>
+    ''' Called by the main program's ticker: with the reminder check switched on (the same setting
+    ''' as the scheduler's), the list of notes due for follow-up opens when there are any.
+    ''' </summary>
+    Public Shared Sub CheckErinnerung()
+        If RegistryBool.GetSetting(RegistrySection.Pfadeinstellungen, "CheckErinnerungen", False) Then
+            Dim cmd As SqlClient.SqlCommand = SqlConnector.CreateSqlCommand
+            cmd.CommandText = "SELECT COUNT(*) FROM AdressenLogbuch WHERE Wiedervorlage=1 AND WiedervorlageDatum<=@Jetzt"
+            cmd.Parameters.AddWithValue("@Jetzt", Now)
+            If UtilInt.NZ(cmd.ExecuteScalar()) > 0 Then AdrWiedervorlageListe.Create().Show()
+        End If
+    End Sub
+
+    ''' <summary>
     ''' The address of the group with this phone number (an incoming call): its phone, mobile or
     ''' fax number, or one of its further numbers (Telefon), compared by digits only. Nothing when
     ''' none has it.

@@ -124,7 +124,7 @@ Partial Class Hauptmenü
         Me.btnPosition1.Location = New System.Drawing.Point(3, 3)
         Me.btnPosition1.Name = "btnPosition1"
         Me.btnPosition1.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition1.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition1.EvrovanClickOnEnter = False
         Me.btnPosition1.EvrovanImageKey = Nothing
         Me.btnPosition1.TabIndex = 1
@@ -139,7 +139,7 @@ Partial Class Hauptmenü
         Me.btnPosition2.Location = New System.Drawing.Point(3, 49)
         Me.btnPosition2.Name = "btnPosition2"
         Me.btnPosition2.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition2.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition2.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition2.EvrovanClickOnEnter = False
         Me.btnPosition2.EvrovanImageKey = Nothing
         Me.btnPosition2.TabIndex = 2
@@ -154,7 +154,7 @@ Partial Class Hauptmenü
         Me.btnPosition3.Location = New System.Drawing.Point(3, 95)
         Me.btnPosition3.Name = "btnPosition3"
         Me.btnPosition3.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition3.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition3.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition3.EvrovanClickOnEnter = False
         Me.btnPosition3.EvrovanImageKey = Nothing
         Me.btnPosition3.TabIndex = 3
@@ -169,7 +169,7 @@ Partial Class Hauptmenü
         Me.btnPosition4.Location = New System.Drawing.Point(3, 141)
         Me.btnPosition4.Name = "btnPosition4"
         Me.btnPosition4.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition4.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition4.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition4.EvrovanClickOnEnter = False
         Me.btnPosition4.EvrovanImageKey = Nothing
         Me.btnPosition4.TabIndex = 4
@@ -184,7 +184,7 @@ Partial Class Hauptmenü
         Me.btnPosition5.Location = New System.Drawing.Point(3, 187)
         Me.btnPosition5.Name = "btnPosition5"
         Me.btnPosition5.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition5.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition5.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition5.EvrovanClickOnEnter = False
         Me.btnPosition5.EvrovanImageKey = Nothing
         Me.btnPosition5.TabIndex = 5
@@ -199,7 +199,7 @@ Partial Class Hauptmenü
         Me.btnPosition6.Location = New System.Drawing.Point(3, 233)
         Me.btnPosition6.Name = "btnPosition6"
         Me.btnPosition6.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition6.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition6.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition6.EvrovanClickOnEnter = False
         Me.btnPosition6.EvrovanImageKey = Nothing
         Me.btnPosition6.TabIndex = 6
@@ -214,7 +214,7 @@ Partial Class Hauptmenü
         Me.btnPosition7.Location = New System.Drawing.Point(119, 3)
         Me.btnPosition7.Name = "btnPosition7"
         Me.btnPosition7.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition7.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition7.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition7.EvrovanClickOnEnter = False
         Me.btnPosition7.EvrovanImageKey = Nothing
         Me.btnPosition7.TabIndex = 7
@@ -229,7 +229,7 @@ Partial Class Hauptmenü
         Me.btnPosition8.Location = New System.Drawing.Point(119, 49)
         Me.btnPosition8.Name = "btnPosition8"
         Me.btnPosition8.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition8.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition8.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition8.EvrovanClickOnEnter = False
         Me.btnPosition8.EvrovanImageKey = Nothing
         Me.btnPosition8.TabIndex = 8
@@ -244,7 +244,7 @@ Partial Class Hauptmenü
         Me.btnPosition9.Location = New System.Drawing.Point(119, 95)
         Me.btnPosition9.Name = "btnPosition9"
         Me.btnPosition9.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition9.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition9.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition9.EvrovanClickOnEnter = False
         Me.btnPosition9.EvrovanImageKey = Nothing
         Me.btnPosition9.TabIndex = 9
@@ -259,7 +259,7 @@ Partial Class Hauptmenü
         Me.btnPosition10.Location = New System.Drawing.Point(119, 141)
         Me.btnPosition10.Name = "btnPosition10"
         Me.btnPosition10.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition10.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition10.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition10.EvrovanClickOnEnter = False
         Me.btnPosition10.EvrovanImageKey = Nothing
         Me.btnPosition10.TabIndex = 10
@@ -274,7 +274,7 @@ Partial Class Hauptmenü
         Me.btnPosition11.Location = New System.Drawing.Point(119, 187)
         Me.btnPosition11.Name = "btnPosition11"
         Me.btnPosition11.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition11.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition11.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition11.EvrovanClickOnEnter = False
         Me.btnPosition11.EvrovanImageKey = Nothing
         Me.btnPosition11.TabIndex = 11
@@ -289,7 +289,7 @@ Partial Class Hauptmenü
         Me.btnPosition12.Location = New System.Drawing.Point(119, 233)
         Me.btnPosition12.Name = "btnPosition12"
         Me.btnPosition12.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition12.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition12.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition12.EvrovanClickOnEnter = False
         Me.btnPosition12.EvrovanImageKey = Nothing
         Me.btnPosition12.TabIndex = 12
@@ -304,7 +304,7 @@ Partial Class Hauptmenü
         Me.btnPosition13.Location = New System.Drawing.Point(235, 3)
         Me.btnPosition13.Name = "btnPosition13"
         Me.btnPosition13.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition13.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition13.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition13.EvrovanClickOnEnter = False
         Me.btnPosition13.EvrovanImageKey = Nothing
         Me.btnPosition13.TabIndex = 13
@@ -319,7 +319,7 @@ Partial Class Hauptmenü
         Me.btnPosition14.Location = New System.Drawing.Point(235, 49)
         Me.btnPosition14.Name = "btnPosition14"
         Me.btnPosition14.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition14.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition14.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition14.EvrovanClickOnEnter = False
         Me.btnPosition14.EvrovanImageKey = Nothing
         Me.btnPosition14.TabIndex = 14
@@ -334,7 +334,7 @@ Partial Class Hauptmenü
         Me.btnPosition15.Location = New System.Drawing.Point(235, 95)
         Me.btnPosition15.Name = "btnPosition15"
         Me.btnPosition15.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition15.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition15.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition15.EvrovanClickOnEnter = False
         Me.btnPosition15.EvrovanImageKey = Nothing
         Me.btnPosition15.TabIndex = 15
@@ -349,7 +349,7 @@ Partial Class Hauptmenü
         Me.btnPosition16.Location = New System.Drawing.Point(235, 141)
         Me.btnPosition16.Name = "btnPosition16"
         Me.btnPosition16.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition16.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition16.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition16.EvrovanClickOnEnter = False
         Me.btnPosition16.EvrovanImageKey = Nothing
         Me.btnPosition16.TabIndex = 16
@@ -364,7 +364,7 @@ Partial Class Hauptmenü
         Me.btnPosition17.Location = New System.Drawing.Point(235, 187)
         Me.btnPosition17.Name = "btnPosition17"
         Me.btnPosition17.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition17.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition17.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition17.EvrovanClickOnEnter = False
         Me.btnPosition17.EvrovanImageKey = Nothing
         Me.btnPosition17.TabIndex = 17
@@ -379,7 +379,7 @@ Partial Class Hauptmenü
         Me.btnPosition18.Location = New System.Drawing.Point(235, 233)
         Me.btnPosition18.Name = "btnPosition18"
         Me.btnPosition18.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition18.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition18.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition18.EvrovanClickOnEnter = False
         Me.btnPosition18.EvrovanImageKey = Nothing
         Me.btnPosition18.TabIndex = 18
@@ -394,7 +394,7 @@ Partial Class Hauptmenü
         Me.btnPosition19.Location = New System.Drawing.Point(351, 3)
         Me.btnPosition19.Name = "btnPosition19"
         Me.btnPosition19.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition19.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition19.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition19.EvrovanClickOnEnter = False
         Me.btnPosition19.EvrovanImageKey = Nothing
         Me.btnPosition19.TabIndex = 19
@@ -409,7 +409,7 @@ Partial Class Hauptmenü
         Me.btnPosition20.Location = New System.Drawing.Point(351, 49)
         Me.btnPosition20.Name = "btnPosition20"
         Me.btnPosition20.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition20.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition20.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition20.EvrovanClickOnEnter = False
         Me.btnPosition20.EvrovanImageKey = Nothing
         Me.btnPosition20.TabIndex = 20
@@ -424,7 +424,7 @@ Partial Class Hauptmenü
         Me.btnPosition21.Location = New System.Drawing.Point(351, 95)
         Me.btnPosition21.Name = "btnPosition21"
         Me.btnPosition21.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition21.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition21.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition21.EvrovanClickOnEnter = False
         Me.btnPosition21.EvrovanImageKey = Nothing
         Me.btnPosition21.TabIndex = 21
@@ -439,7 +439,7 @@ Partial Class Hauptmenü
         Me.btnPosition22.Location = New System.Drawing.Point(351, 141)
         Me.btnPosition22.Name = "btnPosition22"
         Me.btnPosition22.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition22.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition22.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition22.EvrovanClickOnEnter = False
         Me.btnPosition22.EvrovanImageKey = Nothing
         Me.btnPosition22.TabIndex = 22
@@ -454,7 +454,7 @@ Partial Class Hauptmenü
         Me.btnPosition23.Location = New System.Drawing.Point(351, 187)
         Me.btnPosition23.Name = "btnPosition23"
         Me.btnPosition23.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition23.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition23.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition23.EvrovanClickOnEnter = False
         Me.btnPosition23.EvrovanImageKey = Nothing
         Me.btnPosition23.TabIndex = 23
@@ -469,7 +469,7 @@ Partial Class Hauptmenü
         Me.btnPosition24.Location = New System.Drawing.Point(351, 233)
         Me.btnPosition24.Name = "btnPosition24"
         Me.btnPosition24.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition24.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition24.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition24.EvrovanClickOnEnter = False
         Me.btnPosition24.EvrovanImageKey = Nothing
         Me.btnPosition24.TabIndex = 24
@@ -483,7 +483,7 @@ Partial Class Hauptmenü
         Me.btnPosition25.Location = New System.Drawing.Point(467, 3)
         Me.btnPosition25.Name = "btnPosition25"
         Me.btnPosition25.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition25.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition25.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition25.EvrovanClickOnEnter = False
         Me.btnPosition25.EvrovanImageKey = Nothing
         Me.btnPosition25.TabIndex = 25
@@ -497,7 +497,7 @@ Partial Class Hauptmenü
         Me.btnPosition26.Location = New System.Drawing.Point(467, 49)
         Me.btnPosition26.Name = "btnPosition26"
         Me.btnPosition26.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition26.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition26.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition26.EvrovanClickOnEnter = False
         Me.btnPosition26.EvrovanImageKey = Nothing
         Me.btnPosition26.TabIndex = 26
@@ -511,7 +511,7 @@ Partial Class Hauptmenü
         Me.btnPosition27.Location = New System.Drawing.Point(467, 95)
         Me.btnPosition27.Name = "btnPosition27"
         Me.btnPosition27.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition27.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition27.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition27.EvrovanClickOnEnter = False
         Me.btnPosition27.EvrovanImageKey = Nothing
         Me.btnPosition27.TabIndex = 27
@@ -525,7 +525,7 @@ Partial Class Hauptmenü
         Me.btnPosition28.Location = New System.Drawing.Point(467, 141)
         Me.btnPosition28.Name = "btnPosition28"
         Me.btnPosition28.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition28.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition28.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition28.EvrovanClickOnEnter = False
         Me.btnPosition28.EvrovanImageKey = Nothing
         Me.btnPosition28.TabIndex = 28
@@ -539,7 +539,7 @@ Partial Class Hauptmenü
         Me.btnPosition29.Location = New System.Drawing.Point(467, 187)
         Me.btnPosition29.Name = "btnPosition29"
         Me.btnPosition29.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition29.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition29.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition29.EvrovanClickOnEnter = False
         Me.btnPosition29.EvrovanImageKey = Nothing
         Me.btnPosition29.TabIndex = 29
@@ -553,7 +553,7 @@ Partial Class Hauptmenü
         Me.btnPosition30.Location = New System.Drawing.Point(467, 233)
         Me.btnPosition30.Name = "btnPosition30"
         Me.btnPosition30.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition30.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition30.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition30.EvrovanClickOnEnter = False
         Me.btnPosition30.EvrovanImageKey = Nothing
         Me.btnPosition30.TabIndex = 30
@@ -567,7 +567,7 @@ Partial Class Hauptmenü
         Me.btnPosition31.Location = New System.Drawing.Point(583, 3)
         Me.btnPosition31.Name = "btnPosition31"
         Me.btnPosition31.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition31.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition31.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition31.EvrovanClickOnEnter = False
         Me.btnPosition31.EvrovanImageKey = Nothing
         Me.btnPosition31.TabIndex = 31
@@ -581,7 +581,7 @@ Partial Class Hauptmenü
         Me.btnPosition32.Location = New System.Drawing.Point(583, 49)
         Me.btnPosition32.Name = "btnPosition32"
         Me.btnPosition32.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition32.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition32.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition32.EvrovanClickOnEnter = False
         Me.btnPosition32.EvrovanImageKey = Nothing
         Me.btnPosition32.TabIndex = 32
@@ -595,7 +595,7 @@ Partial Class Hauptmenü
         Me.btnPosition33.Location = New System.Drawing.Point(583, 95)
         Me.btnPosition33.Name = "btnPosition33"
         Me.btnPosition33.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition33.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition33.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition33.EvrovanClickOnEnter = False
         Me.btnPosition33.EvrovanImageKey = Nothing
         Me.btnPosition33.TabIndex = 33
@@ -609,7 +609,7 @@ Partial Class Hauptmenü
         Me.btnPosition34.Location = New System.Drawing.Point(583, 141)
         Me.btnPosition34.Name = "btnPosition34"
         Me.btnPosition34.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition34.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition34.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition34.EvrovanClickOnEnter = False
         Me.btnPosition34.EvrovanImageKey = Nothing
         Me.btnPosition34.TabIndex = 34
@@ -624,7 +624,7 @@ Partial Class Hauptmenü
         Me.btnPosition35.Location = New System.Drawing.Point(583, 187)
         Me.btnPosition35.Name = "btnPosition35"
         Me.btnPosition35.Size = New System.Drawing.Size(110, 40)
-        Me.btnPosition35.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Button
+        Me.btnPosition35.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPosition35.EvrovanClickOnEnter = False
         Me.btnPosition35.EvrovanImageKey = Nothing
         Me.btnPosition35.TabIndex = 35
@@ -711,7 +711,7 @@ Partial Class Hauptmenü
         Me.EvrovanFormAutoBackColorEnabled = False
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.None
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.Text = "Hauptmenü"
         Me.FlowLayoutPanelButtons.ResumeLayout(False)
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()

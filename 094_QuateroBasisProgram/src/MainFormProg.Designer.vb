@@ -653,7 +653,7 @@ Partial Class MainFormProg
         Me.EvrovanFormAutoBackColorEnabled = False
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.ohne
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.StatusBar.ResumeLayout(False)
         Me.StatusBar.PerformLayout()
         Me.MenüGroß.ResumeLayout(False)

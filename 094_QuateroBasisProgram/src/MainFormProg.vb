@@ -121,32 +121,32 @@ Public Class MainFormProg
 
     Private Sub mItem_BenutzerBearbeiten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mItem_BenutzerBearbeiten.Click
         If App.ProgrammModus.ProgrammModulModus = ProgrammModulModusTyp.Einsatzplaner Then
-            VorgabeApp.OpenVorgabewerte("Allgemein", "Benutzer", False, AddressOf LoadFormOptionen, VorgabeBaumConfigFile.EinsatzplanerXml)
+            VorgabeApp.OpenVorgabewerte("Allgemein", "Benutzer", False, AddressOf LoadFormOptionen, VorgabeBaumConfigFile.VorgabeBaumConfigAdressenTerminplaner)
         Else
-            VorgabeApp.OpenVorgabewerte("Allgemein", "Benutzer", False, AddressOf LoadFormOptionen, VorgabeBaumConfigFile.SoftwareXml)
+            VorgabeApp.OpenVorgabewerte("Allgemein", "Benutzer", False, AddressOf LoadFormOptionen, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
         End If
     End Sub
 
     Private Sub mItem_Zugriffsrechte_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mItem_Zugriffsrechte.Click
         If App.ProgrammModus.ProgrammModulModus = ProgrammModulModusTyp.Einsatzplaner Then
-            VorgabeApp.OpenVorgabewerte("Allgemein", "Zugriffsrechte", False, AddressOf LoadFormOptionen, VorgabeBaumConfigFile.EinsatzplanerXml)
+            VorgabeApp.OpenVorgabewerte("Allgemein", "Zugriffsrechte", False, AddressOf LoadFormOptionen, VorgabeBaumConfigFile.VorgabeBaumConfigAdressenTerminplaner)
         Else
-            VorgabeApp.OpenVorgabewerte("Allgemein", "Zugriffsrechte", False, AddressOf LoadFormOptionen, VorgabeBaumConfigFile.SoftwareXml)
+            VorgabeApp.OpenVorgabewerte("Allgemein", "Zugriffsrechte", False, AddressOf LoadFormOptionen, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
         End If
     End Sub
 
     Private Sub mItem_Einstellungen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mItem_Einstellungen.Click
         If App.ProgrammModus.ProgrammModulModus = ProgrammModulModusTyp.Einsatzplaner Then
-            VorgabeApp.OpenVorgabewerte("Allgemein", False, False, AddressOf LoadFormOptionen, VorgabeBaumConfigFile.EinsatzplanerXml)
+            VorgabeApp.OpenVorgabewerte("Allgemein", False, False, AddressOf LoadFormOptionen, VorgabeBaumConfigFile.VorgabeBaumConfigAdressenTerminplaner)
         ElseIf App.ProgrammModus.ProgrammModulModus = ProgrammModulModusTyp.Business Then
-            VorgabeApp.OpenVorgabewerte("Allgemein", False, False, AddressOf LoadFormOptionen, VorgabeBaumConfigFile.ServicePartnerXml)
+            VorgabeApp.OpenVorgabewerte("Allgemein", False, False, AddressOf LoadFormOptionen, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
         Else
-            VorgabeApp.OpenVorgabewerte("Allgemein", False, False, AddressOf LoadFormOptionen, VorgabeBaumConfigFile.SoftwareXml)
+            VorgabeApp.OpenVorgabewerte("Allgemein", False, False, AddressOf LoadFormOptionen, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
         End If
     End Sub
 
     Private Sub mItem_AbfrageWizard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mItem_AbfrageWizard.Click
-        If ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Admin_SQLQueryAusführen, True) = False Then Exit Sub
+        If ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.AbfrageWizard, True) = False Then Exit Sub
         Dim Form As New Data.SQLQueryAusführen
         m_ModulAufrufe.FormularÖffnen(Form)
     End Sub
@@ -202,7 +202,7 @@ Public Class MainFormProg
     Private Sub Abmelden()
         App.ArbeitsplatzRegistrierung.ArbeitsplatzRegistrierungStoppen()
         If ZugriffRecht.BenutzerAnmelden = False Then
-            If EvrovanMsgBox.Show("Sie müssen sich anmelden!", EvrovanMsgBoxStyle.RetryCancel, "Anmelden", "Beenden", "Hinweis") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Sie müssen sich anmelden!", EvrovanMsgBoxStyle.ButtonYesNoCustum, "Anmelden", "Beenden", "Hinweis") = EvrovanMsgBoxResult.EvrovanYes Then
                 Call Abmelden()
             Else
                 Application.Exit()
@@ -252,7 +252,7 @@ Public Class MainFormProg
     End Sub
 
     Private Sub LoadNavigationsMenü()
-        btnOptionenMenue.Visible = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Menü_OptionenMenü)
+        btnOptionenMenue.Visible = ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Menü_Vorgabewerte)
         SeperatorOptionen.Visible = btnOptionenMenue.Visible
     End Sub
 
@@ -438,7 +438,7 @@ Public Class MainFormProg
         ' The versions are compared as Double. "Ignorieren" keeps working against the older
         ' database.
         If ProgrammVersion > DBVersion Then
-            If EvrovanMsgBox.Show("Programm ist Version " & ProgrammVersion & ". Datenbank ist Version " & DBVersion & "." & vbCrLf & "Datenbank jetzt automatisch aktualisieren?", EvrovanMsgBoxStyle.YesNo, "Aktualisieren", "Ignorieren", "Datenbank ist älter als der Programmstand") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Programm ist Version " & ProgrammVersion & ". Datenbank ist Version " & DBVersion & "." & vbCrLf & "Datenbank jetzt automatisch aktualisieren?", EvrovanMsgBoxStyle.ButtonYesNo, "Aktualisieren", "Ignorieren", "Datenbank ist älter als der Programmstand") = EvrovanMsgBoxResult.EvrovanYes Then
                 Data.DBConnect.UpdateDatenbank()
             End If
 

@@ -39,34 +39,34 @@ Public Class ModulAufrufe
 
       Case "Adressen"
         ' The license check runs first; the access right is checked only for a licensed module.
-        If RegistrierungOnline.ModulFreigeschalten(Registrierung.Modul.Adressenverwaltung, True) Then
-          If ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.AdressenModulAnzeigen, True) Then
+        If RegistrierungOnline.ModulFreigeschalten(Registrierung.Modul.Adressen, True) Then
+          If ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Adreß_Kundendatei, True) Then
             FormularÖffnen(Adressen.AdrMain.CreateAdressen(), hmButton)
           End If
         End If
 
       Case "Personal"
-        ' Staff needs only the data entry right; no module license is checked.
-        If ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Dateneingabe, True) Then
+        ' Staff needs only the right to view staff; no module license is checked.
+        If ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Personal_ansehen, True) Then
           FormularÖffnen(Adressen.AdrMain.CreatePersonal(), hmButton)
         End If
 
       Case "Terminplaner"
         If RegistrierungOnline.ModulFreigeschalten(Registrierung.Modul.Terminplaner, True) Then
-          If ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.erVerwBenutzerverwaltung, True) Then
+          If ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Terminplaner, True) Then
             FormularÖffnen(Terminplaner.tpMain.Create(), hmButton)
           End If
         End If
 
       Case "Onlineaufträge"
         ' Only the license is checked here, with no access right.
-        If RegistrierungOnline.ModulFreigeschalten(Registrierung.Modul.WebService, True) Then
+        If RegistrierungOnline.ModulFreigeschalten(Registrierung.Modul.Onlineaufträge, True) Then
           FormularÖffnen(ABA_Online.AuftragFuerWebService.Create(), hmButton)
         End If
 
       Case "Kundendienst"
         If RegistrierungOnline.ModulFreigeschalten(Registrierung.Modul.Kundendienst, True) Then
-          If ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.KundenDienst, True) Then
+          If ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Zusatzmodul_Kundendienst, True) Then
             FormularÖffnen(Kundendienst.KDMain.Create(), hmButton)
           End If
         End If

@@ -83,7 +83,7 @@ Public Class GKalenderContainerTermin
     Public Sub Löschen()
         ' ID -1 from the constructor means not stored, so there is nothing to delete.
         If ID <= 0 Then Exit Sub
-        Dim sqlC As SqlClient.SqlCommand = SqlConnector.CreateSqlCommand
+        Dim sqlC As SqlClient.SqlCommand = tpConnect.SqlConnector.CreateSqlCommand
         sqlC.CommandText = "DELETE FROM pm_GKalenderContainerTemp WHERE ID=@ID"
         sqlC.Parameters.AddWithValue("@ID", ID)
         sqlC.ExecuteNonQuery()
@@ -98,7 +98,7 @@ Public Class GKalenderContainerTermin
         If UtilString.IsStringLeer(EventID) OrElse UtilString.IsStringLeer(KalenderID) Then Exit Sub
         'Termin Suchen in Kalenderbeleg
 
-        Dim sqlC As SqlClient.SqlCommand = SqlConnector.CreateSqlCommand
+        Dim sqlC As SqlClient.SqlCommand = tpConnect.SqlConnector.CreateSqlCommand
         sqlC.CommandText = " SELECT tb.TeilaufgabeNr As LfdNr, tb.ProjektID, tb.RessourceID  " &
             " FROM pm_RessourcenBelegung As tb " &
             "   INNER JOIN pm_Objekte As o ON o.RessourceID=tb.RessourceID " &
@@ -106,7 +106,7 @@ Public Class GKalenderContainerTermin
             " WHERE tb.EventID=@EventID AND o.GKalenderID=@KalenderID "
         sqlC.Parameters.AddWithValue("@EventID", EventID)
         sqlC.Parameters.AddWithValue("@KalenderID", KalenderID)
-        Dim dt As DataTable = SqlConnector.GetData(sqlC)
+        Dim dt As DataTable = tpConnect.SqlConnector.GetData(sqlC)
         ' The first row of the active bookings wins; deleted bookings are only searched when no
         ' active one matches.
         If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
@@ -123,7 +123,7 @@ Public Class GKalenderContainerTermin
         sqlC.Parameters.Clear()
         sqlC.Parameters.AddWithValue("@EventID", EventID)
         sqlC.Parameters.AddWithValue("@KalenderID", KalenderID)
-        dt = SqlConnector.GetData(sqlC)
+        dt = tpConnect.SqlConnector.GetData(sqlC)
         If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
             LfdNr = UtilInt.NZ(dt.Rows(0)!LfdNr)
             ProjektID = UtilInt.NZ(dt.Rows(0)!ProjektID)
@@ -155,7 +155,7 @@ Public Class GKalenderContainerTermin
         ' returned and IsTerminAktuell answers False.
         If LfdNr <= 0 OrElse ProjektID <= 0 OrElse RessourceID <= 0 Then Return #1/1/1900#
         '1. aktive Termine
-        Dim sqlC As SqlClient.SqlCommand = SqlConnector.CreateSqlCommand
+        Dim sqlC As SqlClient.SqlCommand = tpConnect.SqlConnector.CreateSqlCommand
         sqlC.CommandText = "SELECT b.GeändertGoogle FROM pm_RessourcenBelegung As b " &
             "WHERE b.TeilaufgabeNr=@LfdNr AND b.RessourceID=@RessourceID"
         sqlC.Parameters.AddWithValue("@LfdNr", LfdNr)

@@ -51,7 +51,7 @@ Public Class GKalenderContainerTerminProvider
     Public Shared Sub GenerateGKalenderTerminFromKey(ByVal nGKalTerminKey As String, ByRef nGKalTermin As GKalenderContainerTermin)
         ' The object must already exist; it is filled in place and never created here.
         If nGKalTermin Is Nothing Then Exit Sub
-        If IsStringLeer(nGKalTerminKey) Then Exit Sub
+        If UtilString.IsStringLeer(nGKalTerminKey) Then Exit Sub
         Dim Parameters() As String = nGKalTerminKey.Split(GKALENDER_KEY_TRENNZEICHEN)
         ' Any other number of parts leaves the passed object unchanged without an error. An
         ' empty key or a Nothing target is handled the same way.
@@ -71,7 +71,7 @@ Public Class GKalenderContainerTerminProvider
     ''' <remarks></remarks>
     Public Shared Sub GenerateTpTerminFromKey(ByVal nGKalTerminKey As String, ByRef nTmTermin As tpTermin)
         If nTmTermin Is Nothing Then Exit Sub
-        If IsStringLeer(nGKalTerminKey) Then Exit Sub
+        If UtilString.IsStringLeer(nGKalTerminKey) Then Exit Sub
         Dim Parameters() As String = nGKalTerminKey.Split(GKALENDER_KEY_TRENNZEICHEN)
         ' As in GenerateGKalenderTerminFromKey, the values are applied only when there are
         ' exactly three parts.

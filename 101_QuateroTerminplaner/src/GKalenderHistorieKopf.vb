@@ -32,12 +32,12 @@ Public Class GKalenderHistorieKopf
 
            ' The insert does not return the new ID, so the row is found again by Bezeichnung and
            ' Datum. MAX picks the newest if several rows match. -1 means none was found.
-           Dim cmd As SqlClient.SqlCommand = SqlConnector.CreateSqlCommand
+           Dim cmd As SqlClient.SqlCommand = tpConnect.SqlConnector.CreateSqlCommand
            cmd.CommandText = "SELECT MAX(ID) FROM pm_GKalenderHistorieKopf WHERE Bezeichnung=@Bezeichnung AND Datum=@Datum"
            cmd.Parameters.AddWithValue("@Bezeichnung", Bezeichnung)
            cmd.Parameters.AddWithValue("@Datum", Datum)
 
-           Return UtilInt.NZ(SqlConnector.GetOneValue(cmd), -1)
+           Return UtilInt.NZ(tpConnect.SqlConnector.GetOneValue(cmd), -1)
        End Function
 
 
@@ -47,7 +47,7 @@ Public Class GKalenderHistorieKopf
 	''' </summary>
 	Public Sub Löschen()
 		If ID > 0 Then
-			Dim cmd As SqlClient.SqlCommand = SqlConnector.CreateSqlCommand
+			Dim cmd As SqlClient.SqlCommand = tpConnect.SqlConnector.CreateSqlCommand
                cmd.CommandText = "DELETE FROM pm_GKalenderHistorieKopf WHERE ID=@ID"
 			cmd.Parameters.AddWithValue("@ID", ID)
 

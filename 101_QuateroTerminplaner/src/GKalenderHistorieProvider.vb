@@ -54,7 +54,7 @@ Public Class GKalenderHistorieProvider
        ''' Detail rows of one header. An unknown IDKopf gives an empty table.
        ''' </summary>
        Public Shared Function GetDetailSätzeView(IDKopf As Integer) As DataTable
-           Dim cmd As SqlClient.SqlCommand = SqlConnector.CreateSqlCommand
+           Dim cmd As SqlClient.SqlCommand = tpConnect.SqlConnector.CreateSqlCommand
            cmd.CommandText = "SELECT [ID], " & _
                       " [EventID],[KalenderID],[KalenderName],[LfdNr],[ProjektID],[RessourceID],[Personal_Arbeitsmittel], " & _
                       " [Name],[Beschreibung],[Anfang],[Ende],[Ort],[Geändert],[AbgleichStatus], " & _
@@ -65,7 +65,7 @@ Public Class GKalenderHistorieProvider
                       " FROM pm_GKalenderHistorieDetails WHERE IDKopf=@IDKopf"
            cmd.Parameters.AddWithValue("@IDKopf", IDKopf)
 
-           Return SqlConnector.GetData(cmd)
+           Return tpConnect.SqlConnector.GetData(cmd)
        End Function
 
 
@@ -107,7 +107,7 @@ Public Class GKalenderHistorieProvider
 	''' (ExecutedUserName NULL).
 	''' </summary>
 	Private Sub HistorieDetailsAnlegen(IDKopf As Integer)
-           Dim cmd As SqlClient.SqlCommand = SqlConnector.CreateSqlCommand
+           Dim cmd As SqlClient.SqlCommand = tpConnect.SqlConnector.CreateSqlCommand
            cmd.CommandText = " INSERT INTO [pm_GKalenderHistorieDetails] " & _
                            " ([IDKopf],[EventID],[KalenderID],[KalenderName],[LfdNr],[ProjektID],[RessourceID],[Personal_Arbeitsmittel], " & _
                            " [Name],[Beschreibung],[Anfang],[Ende],[Ort],[Geändert],[AbgleichStatus], " & _
@@ -133,7 +133,7 @@ Public Class GKalenderHistorieProvider
 
            ' Rows written by other computers to the shared temp table are not logged under this
            ' header.
-           cmd.Parameters.AddWithValue("@RechnerID", SqlConnector.GetSqlComputerId)
+           cmd.Parameters.AddWithValue("@RechnerID", tpConnect.SqlConnector.GetSqlComputerId)
            cmd.Parameters.AddWithValue("@IDKopf", IDKopf)
            cmd.Parameters.AddWithValue("@UserIDSachbearbeiter", ZugriffRecht.GetCurrentUserID())
 
@@ -142,7 +142,7 @@ Public Class GKalenderHistorieProvider
 
 
 	Private Sub HistorieDetailsLöschen(IDKopf As Integer)
-           Dim cmd As SqlClient.SqlCommand = SqlConnector.CreateSqlCommand
+           Dim cmd As SqlClient.SqlCommand = tpConnect.SqlConnector.CreateSqlCommand
            cmd.CommandText = "DELETE FROM [pm_GKalenderHistorieDetails] WHERE IDKopf=@IDKopf"
            cmd.Parameters.AddWithValue("@IDKopf", IDKopf)
 
@@ -159,10 +159,10 @@ Public Class GKalenderHistorieProvider
            Dim tage As Integer = tpGKalenderAbgleichProvider.Abgleich_HistorieTageSpeichern
            Dim bisDatum As Date = Date.Today.AddDays(tage * -1)
 
-           Dim cmd As SqlClient.SqlCommand = SqlConnector.CreateSqlCommand
+           Dim cmd As SqlClient.SqlCommand = tpConnect.SqlConnector.CreateSqlCommand
            cmd.CommandText = "SELECT [ID] FROM [pm_GKalenderHistorieKopf] WHERE Datum < @BisDatum "
            cmd.Parameters.AddWithValue("@BisDatum", bisDatum)
-           Dim dt As DataTable = SqlConnector.GetData(cmd)
+           Dim dt As DataTable = tpConnect.SqlConnector.GetData(cmd)
 
            If dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then
                For Each row As DataRow In dt.Rows

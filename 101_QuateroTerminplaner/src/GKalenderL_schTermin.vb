@@ -59,7 +59,7 @@ Public Class GKalenderLöschTermin
     Public Function Löschen() As Boolean
         If UtilString.IsStringLeer(EventID) OrElse UtilString.IsStringLeer(KalenderID) Then Return False
 
-        Dim cmd As SqlClient.SqlCommand = SqlConnector.CreateSqlCommand
+        Dim cmd As SqlClient.SqlCommand = tpConnect.SqlConnector.CreateSqlCommand
         cmd.CommandText = "DELETE FROM pm_GKalenderTermineGelöscht WHERE EventID=@EventID AND KalenderID=@KalenderID"
         cmd.Parameters.AddWithValue("@EventID", UtilString.NZLeft(EventID, 255))
         cmd.Parameters.AddWithValue("@KalenderID", UtilString.NZLeft(KalenderID, 255))

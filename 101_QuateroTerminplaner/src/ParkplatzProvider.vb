@@ -64,7 +64,7 @@ Public Class ParkplatzProvider
         Dim ToObjekte(0) As tpObjekt
 
         'Bei Gruppe alle Objekte nehmen, sonst grundsätzliches Objekt
-        If tpObjekt.GetTypId(Ressource.RessourceId) = clsGruppe Then
+        If tpObjekt.GetTypId(Ressource.RessourceId) = Gruppe Then
             Dim Mitglieder As List(Of tpObjekt) = tpObjekt.GetGruppe(Ressource.RessourceId)
             If Mitglieder.Count > 0 Then
                 ' ReDim without Preserve replaces the one-slot array, so the group members fill it
@@ -83,8 +83,8 @@ Public Class ParkplatzProvider
 
         'Projekt/Vorgang Objekt zuordnen
         If Not UtilString.IsStringLeer(ParkTermin.ProjektNr) Then
-            If tpProjektObjektProvider.IsProjektInTerminplaner(ParkTermin.ProjektNr) Then
-                Dim ProjektObjekt As tpObjekt = tpProjektObjektProvider.GetObjektToProjekt(ParkTermin.ProjektNr)
+            If tpProjektObjektProvider.IsProjektInTerminplaner(ParkTermin.ProjektNr, tpProjektObjektProvider.ProjektArt.P) Then
+                Dim ProjektObjekt As tpObjekt = tpProjektObjektProvider.GetObjektToProjekt(ParkTermin.ProjektNr, tpProjektObjektProvider.ProjektArt.P)
                 If ProjektObjekt IsNot Nothing Then
                     ' The project object is appended only if it is not already a participant,
                     ' which avoids a duplicate entry when it belongs to the dropped group.
@@ -107,8 +107,8 @@ Public Class ParkplatzProvider
             ' the Vorgang number; ParkKDTerminVerarbeiten builds the same form by appending "01".
             ' A VorgangNr shorter than two characters makes Substring throw.
             Dim VorgangsNummer As String = ParkTermin.VorgangNr.Substring(0, ParkTermin.VorgangNr.Length - 2)
-            If tpProjektObjektProvider.IsProjektInTerminplaner(VorgangsNummer, tpProjektObjektProvider.ProjektArt.Vorgang) Then
-                Dim VorgangObjekt As tpObjekt = tpProjektObjektProvider.GetObjektToProjekt(VorgangsNummer, tpProjektObjektProvider.ProjektArt.Vorgang)
+            If tpProjektObjektProvider.IsProjektInTerminplaner(VorgangsNummer, tpProjektObjektProvider.ProjektArt.V) Then
+                Dim VorgangObjekt As tpObjekt = tpProjektObjektProvider.GetObjektToProjekt(VorgangsNummer, tpProjektObjektProvider.ProjektArt.V)
                 If VorgangObjekt IsNot Nothing Then
                     Dim q = (From o As tpObjekt In ToObjekte Where o.RessourceId = VorgangObjekt.RessourceId).FirstOrDefault
                     If q Is Nothing Then
@@ -145,7 +145,7 @@ Public Class ParkplatzProvider
         ' appointment was created.
         If Tm.TerminAnlegen(Nothing, ToObjekte, Nothing) Then
             'bei Outlook einbinden
-            If Basis.Registry.RegistryBool.GetSetting(17, "TerminNachOutlook", False) Then
+            If Basis.Registry.RegistryBool.GetSetting(Basis.Registry.RegistrySection.Terminplaner, "TerminNachOutlook", False) Then
                 Tm.TerminNachOutlook(True)
             End If
 
@@ -157,7 +157,7 @@ Public Class ParkplatzProvider
 
             If ParkTermin.Herkunft = ParkplatzTermin.HerkunftArt.Auftragsannahme Then
                 boolTerminLöschen = False '--> erst nach Bestätigung der Frage löschen
-                If Basis.Forms.EvrovanMsgBox.Show("Soll für den Termin ein Arbeitsauftrag angelegt werden?", EvrovanMsgBoxStyle.JaNein, "Auftrag anlegen", "Nicht anlegen", _
+                If Basis.Forms.EvrovanMsgBox.Show("Soll für den Termin ein Arbeitsauftrag angelegt werden?", EvrovanMsgBoxStyle.ButtonYesNo, "Auftrag anlegen", "Nicht anlegen", _
                                   "Terminpark", "ArbErstellen", "Regie Arbeitsauftrag anlegen") = MsgBoxResult.Yes Then
                     '--> ArbeitsAuftragAnlegen <--
                     If ParkTermin.AnnahmeTermin IsNot Nothing Then
@@ -284,7 +284,7 @@ Public Class ParkplatzProvider
         Dim ToObjekte(0) As tpObjekt
 
         'Bei Gruppe alle Objekte nehmen, sonst grundsätzliches Objekt
-        If tpObjekt.GetTypId(Ressource.RessourceId) = clsGruppe Then
+        If tpObjekt.GetTypId(Ressource.RessourceId) = Gruppe Then
             Dim Mitglieder As List(Of tpObjekt) = tpObjekt.GetGruppe(Ressource.RessourceId)
             If Mitglieder.Count > 0 Then
                 ReDim ToObjekte(Mitglieder.Count - 1)
@@ -314,7 +314,7 @@ Public Class ParkplatzProvider
                 MsgBox("Fälligkeit konnte nicht gefunden werden! Wartungsauftrag kann nicht angelegt werden.", MsgBoxStyle.Exclamation, "Hinweis")
                 Return False
             End If
-            If Basis.Forms.EvrovanMsgBox.Show("Soll für den Termin ein Wartungsauftrag angelegt werden?", EvrovanMsgBoxStyle.JaNein, "Auftrag anlegen", "Nicht anlegen", _
+            If Basis.Forms.EvrovanMsgBox.Show("Soll für den Termin ein Wartungsauftrag angelegt werden?", EvrovanMsgBoxStyle.ButtonYesNo, "Auftrag anlegen", "Nicht anlegen", _
                               "TerminFälligk", "WartErstellen", "Regie Wartungsauftrag anlegen") = MsgBoxResult.Yes Then
                 Dim KDR As New Quatero.Kundendienst.Allgemein.KDRegieProviderBasis
                 KDR.NachÜbergabeVorgangAnzeigen = False
@@ -342,16 +342,16 @@ Public Class ParkplatzProvider
     Public Shared Function TerminInParkplatzVerschieben(ByVal Tm As tpTermin) As Boolean
         ' Each prompt that is not confirmed returns False before anything is written or deleted.
         If Tm.ExistsOtherRessources Then
-            If Basis.Forms.EvrovanMsgBox.Show("Am Termin sind noch weitere Personal/Arbeitsmittel beteiligt. Wenn Sie den Termin jetzt parken wird dieser vom Haupttermin getrennt!", EvrovanMsgBoxStyle.OKAbbrechen _
-                               Or EvrovanMsgBoxStyle.StandardButton2, "Ignorieren", "Abbrechen", "Termin parken Rückfrage") <> MsgBoxResult.Yes Then
+            If Basis.Forms.EvrovanMsgBox.Show("Am Termin sind noch weitere Personal/Arbeitsmittel beteiligt. Wenn Sie den Termin jetzt parken wird dieser vom Haupttermin getrennt!", EvrovanMsgBoxStyle.ButtonYesNoCustum _
+                               Or EvrovanMsgBoxStyle.DefaultButtonNo, "Ignorieren", "Abbrechen", "Termin parken Rückfrage") <> MsgBoxResult.Yes Then
                 Return False
             End If
         End If
 
         If Tm.SerienId > 0 Then
             If Tm.ExistsOtherTermineToSerie Then
-                If Basis.Forms.EvrovanMsgBox.Show("Zum Termin existieren weitere Termine in einer Serie. Wenn Sie den Termin jetzt parken wird dieser von der Serie getrennt!", EvrovanMsgBoxStyle.OKAbbrechen _
-                                   Or EvrovanMsgBoxStyle.StandardButton2, "Ignorieren", "Abbrechen", "Termin parken Rückfrage") <> MsgBoxResult.Yes Then
+                If Basis.Forms.EvrovanMsgBox.Show("Zum Termin existieren weitere Termine in einer Serie. Wenn Sie den Termin jetzt parken wird dieser von der Serie getrennt!", EvrovanMsgBoxStyle.ButtonYesNoCustum _
+                                   Or EvrovanMsgBoxStyle.DefaultButtonNo, "Ignorieren", "Abbrechen", "Termin parken Rückfrage") <> MsgBoxResult.Yes Then
                     Return False
                 End If
             End If
@@ -359,8 +359,8 @@ Public Class ParkplatzProvider
 
         '"Termin mit Erinnerung"
         If Tm.ExistsErinnerung Then
-            If Basis.Forms.EvrovanMsgBox.Show("Zum Termin existiert eine Erinnerung. Wenn Sie den Termin jetzt parken wird die Erinnerung verworfen!", EvrovanMsgBoxStyle.OKAbbrechen _
-                               Or EvrovanMsgBoxStyle.StandardButton2, "Ignorieren", "Abbrechen", "Termin parken Rückfrage") <> MsgBoxResult.Yes Then
+            If Basis.Forms.EvrovanMsgBox.Show("Zum Termin existiert eine Erinnerung. Wenn Sie den Termin jetzt parken wird die Erinnerung verworfen!", EvrovanMsgBoxStyle.ButtonYesNoCustum _
+                               Or EvrovanMsgBoxStyle.DefaultButtonNo, "Ignorieren", "Abbrechen", "Termin parken Rückfrage") <> MsgBoxResult.Yes Then
                 Return False
             End If
         End If
@@ -494,8 +494,8 @@ Public Class ParkplatzProvider
                     felder.Beschreibung = loc.Termin.Beschreibung
                     ' Hour and minute are padded to two digits independent of culture, so 9:05
                     ' shows as "09:05".
-                    felder.Beginn = loc.Termin.Anfang.ToShortDateString + " " + Format(loc.Termin.Anfang.Hour, "00") + ":" + Format(loc.Termin.Anfang.Minute, "00")
-                    felder.Ende = loc.Termin.Ende.ToShortDateString + " " + Format(loc.Termin.Ende.Hour, "00") + ":" + Format(loc.Termin.Ende.Minute, "00")
+                    felder.Beginn = loc.Termin.Anfang.ToShortDateString + " " + Microsoft.VisualBasic.Strings.Format(loc.Termin.Anfang.Hour, "00") + ":" + Microsoft.VisualBasic.Strings.Format(loc.Termin.Anfang.Minute, "00")
+                    felder.Ende = loc.Termin.Ende.ToShortDateString + " " + Microsoft.VisualBasic.Strings.Format(loc.Termin.Ende.Hour, "00") + ":" + Microsoft.VisualBasic.Strings.Format(loc.Termin.Ende.Minute, "00")
                     felder.KundenNr = myAdr.Nummer
                     felder.KundenName = myAdr.Name1
                     felder.KundenName2 = myAdr.Name2

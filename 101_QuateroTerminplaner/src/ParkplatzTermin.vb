@@ -68,7 +68,7 @@ Public Class ParkplatzTermin
         Public Sub Nachlesen()
             If Me.ID <= 0 Then Return
 
-            Dim t As DataTable = SqlConnector.GetData("SELECT * FROM KT_AuftragsAnnahme_Park WHERE ID=" & Me.ID)
+            Dim t As DataTable = tpConnect.SqlConnector.GetData("SELECT * FROM KT_AuftragsAnnahme_Park WHERE ID=" & Me.ID)
             ' If no row is found, all properties keep their previous values.
             If t IsNot Nothing AndAlso t.Rows.Count > 0 Then
                 Anlagedatum = UtilDate.NZ(t.Rows(0)("Anlage"))
@@ -117,7 +117,7 @@ Public Class ParkplatzTermin
         If Me.ID <= 0 Then Return
 
         If Me.Herkunft = HerkunftArt.Terminplaner Then
-            Dim ds As DataTable = SqlConnector.GetData("SELECT * FROM pm_Parkplatz WHERE ID=" & ID)
+            Dim ds As DataTable = tpConnect.SqlConnector.GetData("SELECT * FROM pm_Parkplatz WHERE ID=" & ID)
             If ds IsNot Nothing AndAlso ds.Rows.Count > 0 Then
                 Anlagedatum = UtilDate.NZ(ds.Rows(0)("Anlagedatum"))
                 Beschreibung = UtilString.NZ(ds.Rows(0)("Beschreibung"))
@@ -238,12 +238,12 @@ Public Class ParkplatzTermin
         ' log line shows that date.
         Nachlesen()
         If Me.Herkunft = HerkunftArt.Terminplaner Then
-            Dim cmd As SqlCommand = SqlConnector.CreateSqlCommand()
+            Dim cmd As SqlCommand = tpConnect.SqlConnector.CreateSqlCommand()
             cmd.CommandText = "DELETE FROM pm_Parkplatz WHERE ID=@ID"
             cmd.Parameters.AddWithValue("@ID", ID)
             cmd.ExecuteNonQuery()
         ElseIf Me.Herkunft = HerkunftArt.Auftragsannahme Then
-            Dim cmd As SqlCommand = SqlConnector.CreateSqlCommand()
+            Dim cmd As SqlCommand = tpConnect.SqlConnector.CreateSqlCommand()
             cmd.CommandText = "DELETE FROM KT_AuftragsAnnahme_Park WHERE ID=@ID"
             cmd.Parameters.AddWithValue("@ID", ID)
             cmd.ExecuteNonQuery()
@@ -257,14 +257,14 @@ Public Class ParkplatzTermin
                     " AnfangDatum:" & Me.Anfang.ToShortDateString & " " & Me.Anfang.ToShortTimeString &
                     " KdNr: " & Me.KundenNr & " Beschr.:" & UtilString.NZLeft(Beschreibung, 100) &
                     " Monteur:" & If(objekt IsNot Nothing, CStr(objekt.AngestelltenNr), Nothing) & " ID:" & Me.ID,
-                    ProgLog.Wichtigkeit.Normal)
+                    ProgLog.Wichtigkeit.unkritisch)
     End Sub
 
     Public Function GetZeitstempel() As Byte()
         ' Unstored entries return Nothing. Otherwise the Zeitstempel column of the
         ' pm_Parkplatz row is returned.
         If Me.ID <= 0 Then Return Nothing
-        Return SqlConnector.DLookUpResultObject("Zeitstempel", "pm_Parkplatz",
+        Return tpConnect.SqlConnector.DLookUpResultObject("Zeitstempel", "pm_Parkplatz",
                                                 "ID=" & Me.ID)
     End Function
 

@@ -136,7 +136,7 @@ Partial Class frmGeolocateTermineAuswahl
         Me.grdAuswahl.EvrovanDGVColsNotInvisible = Nothing
         Me.grdAuswahl.EvrovanDGVEditColumns = Nothing
         Me.grdAuswahl.EvrovanDGVRegistryKey = "Tp_GeolocateAuswahl"
-        Me.grdAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdAuswahl.TabIndex = 5
         '
         'bsAuswahl
@@ -175,7 +175,7 @@ Partial Class frmGeolocateTermineAuswahl
         Me.dtpVon.Location = New System.Drawing.Point(43, 63)
         Me.dtpVon.Name = "dtpVon"
         Me.dtpVon.Size = New System.Drawing.Size(154, 20)
-        Me.dtpVon.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.None
+        Me.dtpVon.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Standard
         Me.dtpVon.TabIndex = 16
         Me.dtpVon.Value = New Date(2009, 7, 28, 0, 0, 0, 0)
         Me.dtpVon.ValueChangedCallback = Nothing
@@ -188,7 +188,7 @@ Partial Class frmGeolocateTermineAuswahl
         Me.dtpBis.Location = New System.Drawing.Point(219, 63)
         Me.dtpBis.Name = "dtpBis"
         Me.dtpBis.Size = New System.Drawing.Size(154, 20)
-        Me.dtpBis.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.None
+        Me.dtpBis.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Standard
         Me.dtpBis.TabIndex = 15
         Me.dtpBis.Value = New Date(2009, 7, 28, 0, 0, 0, 0)
         Me.dtpBis.ValueChangedCallback = Nothing
@@ -331,7 +331,7 @@ Partial Class frmGeolocateTermineAuswahl
         Me.btnFinden.Location = New System.Drawing.Point(580, 446)
         Me.btnFinden.Name = "btnFinden"
         Me.btnFinden.Size = New System.Drawing.Size(87, 24)
-        Me.btnFinden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.StandardVB
+        Me.btnFinden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnFinden.EvrovanClickOnEnter = False
         Me.btnFinden.EvrovanImageKey = "GPS"
         Me.btnFinden.TabIndex = 20
@@ -359,7 +359,7 @@ Partial Class frmGeolocateTermineAuswahl
         Me.txtAusgangsbunktAdr.EvrovanDataBoundProzentBox = False
         Me.txtAusgangsbunktAdr.EvrovanFormatEnabled = False
         Me.txtAusgangsbunktAdr.EvrovanFormatString = "#,##0.00"
-        Me.txtAusgangsbunktAdr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.VB
+        Me.txtAusgangsbunktAdr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtAusgangsbunktAdr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAusgangsbunktAdr.EvrovanOnFocusTextSelected = False
         Me.txtAusgangsbunktAdr.EvrovanProzentAusgabeAktivieren = False
@@ -413,7 +413,7 @@ Partial Class frmGeolocateTermineAuswahl
         Me.Name = "frmGeolocateTermineAuswahl"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.None
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.Text = "Geocoding - Termine eingrenzen"
         CType(Me.bs, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.bNavAuswahl, System.ComponentModel.ISupportInitialize).EndInit()

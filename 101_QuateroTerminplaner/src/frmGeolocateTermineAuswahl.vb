@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports Quatero.Basis.Datentypen
 Imports Quatero.Basis.Registry
-Imports tpConnect = Quatero.Terminplaner.Allgemein.tpConnect
+Imports tpConnect = Quatero.Terminplaner.tpConnect
 
 Public Class frmGeolocateTermineAuswahl
 

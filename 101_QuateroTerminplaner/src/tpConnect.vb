@@ -327,14 +327,14 @@ Public Class tpConnect
             If Anlegen Then
                 Dim antwort As EvrovanMsgBoxResult
                 If Meldung Then
-                    antwort = EvrovanMsgBox.Show("Monteur " & AngestelltenNr & " nicht gefunden!", EvrovanMsgBoxStyle.YesNo, "Anlegen", "Abbrechen", "TerminAnlegen", "Monteur anlegen")
+                    antwort = EvrovanMsgBox.Show("Monteur " & AngestelltenNr & " nicht gefunden!", EvrovanMsgBoxStyle.ButtonYesNo, "Anlegen", "Abbrechen", "TerminAnlegen", "Monteur anlegen")
 
                 Else
                     ' With Meldung False the mechanic is created without asking.
-                    antwort = EvrovanMsgBoxResult.Yes
+                    antwort = EvrovanMsgBoxResult.EvrovanYes
 
                 End If
-                If antwort = EvrovanMsgBoxResult.Yes Then
+                If antwort = EvrovanMsgBoxResult.EvrovanYes Then
                     dt = SqlConnector.GetData("SELECT Name1 FROM Adressen WHERE Gruppe=4 AND Nummer=" & AngestelltenNr)
                     If dt.Rows.Count > 0 Then
                         Dim objNeu As New tpObjekt
@@ -374,7 +374,7 @@ Public Class tpConnect
                 Dim tmVorgang As New tpTermin With {.VorgangNr = VorgangNr}
                 sMonteur = SqlConnector.DLookUp("Monteur", "KT_ABA_Termin", "Nummer='" & Replace(tmVorgang.GetVorgangsNr_Nummer, "'", "''") & "' AND LfdNr='" & Replace(tmVorgang.GetVorgangsNr_LfdNr, "'", "''") & "'")
                 If Not UtilString.IsStringLeer(sMonteur) Then
-                    Dim objekt As tpObjekt = tpProjektObjektProvider.GetObjektToProjekt(sMonteur, tpProjektObjektProvider.ProjektArt.EINSATZ)
+                    Dim objekt As tpObjekt = tpProjektObjektProvider.GetObjektToProjekt(sMonteur, tpProjektObjektProvider.ProjektArt.P)
                     If Not objekt Is Nothing Then
                         If objekt.RessourceId > 0 Then
                             RessourcenId = objekt.RessourceId
@@ -496,6 +496,13 @@ Public Class tpConnect
         cmd.ExecuteNonQuery()
     End Sub
 
+    ''' <summary>
+    ''' Writes a log-book entry for appointments deleted in bulk (settings pages).
+    ''' </summary>
+    Public Shared Sub tpProgLogEintragTerminLöschen(ByVal Text As String)
+        ProgLog.Anlegen(ProgLog.EvrovanModul.Terminplaner, Text, ProgLog.Wichtigkeit.unkritisch)
+    End Sub
+
     Public Shared Sub CheckErinnerung()
         ' Reminders are checked only when this registry flag is set, and it defaults to off.
         ' The message stack opens only if something is due.
@@ -608,7 +615,7 @@ Public Class tpConnect
         Dim Gesperrt As Boolean = tm.IsMobilGesperrt
         If Gesperrt Then
             If MeldungAusgeben Then
-                EvrovanMsgBox.Show("Der Termin kann nicht verändert werden!" & vbCrLf & "Zugehöriger Vorgang '" & tm.GetVorgangsNr_Nummer & "' ist auf einem mobilem Gerät.", EvrovanMsgBoxStyle.NurOK, "Hinweis")
+                EvrovanMsgBox.Show("Der Termin kann nicht verändert werden!" & vbCrLf & "Zugehöriger Vorgang '" & tm.GetVorgangsNr_Nummer & "' ist auf einem mobilem Gerät.", EvrovanMsgBoxStyle.ButtonOKOnly, "Hinweis")
             End If
         End If
         Return Gesperrt
@@ -622,10 +629,10 @@ Public Class tpConnect
         ' In touch planner mode the options open at the planner navigation. In every other
         ' mode they open at the calendar.
         Dim StartMode As ProgramOptionsNavBaum
-        If ProgrammModus.ProgrammModulModus = ProgrammModulModusTyp.TOUCH_TERMINPLANER Then
-            StartMode = ProgramOptionsNavBaum.TpNavigation
+        If App.ProgrammModus.ProgrammModulModus = ProgrammModulModusTyp.TOUCH_TERMINPLANER Then
+            StartMode = ProgramOptionsNavBaum.Einsatzplaner
         Else
-            StartMode = ProgramOptionsNavBaum.Kalender
+            StartMode = ProgramOptionsNavBaum.Einsatzplaner
         End If
         ProgramOptionsAufruf.OpenProgramOptions(VorgabeParentNode.Terminplaner.ToString(), Nothing, Nothing, Nothing, True, Nothing, StartMode)
 
@@ -635,15 +642,15 @@ Public Class tpConnect
         ' path differs.
         If VorgabeApp.IsProgramOptionsNeuAktiv Then
             Dim StartMode As ProgramOptionsNavBaum
-            If ProgrammModus.ProgrammModulModus = ProgrammModulModusTyp.TOUCH_TERMINPLANER Then
-                StartMode = ProgramOptionsNavBaum.TpNavigation
+            If App.ProgrammModus.ProgrammModulModus = ProgrammModulModusTyp.TOUCH_TERMINPLANER Then
+                StartMode = ProgramOptionsNavBaum.Einsatzplaner
             Else
-                StartMode = ProgramOptionsNavBaum.Kalender
+                StartMode = ProgramOptionsNavBaum.Einsatzplaner
             End If
 
             ProgramOptionsAufruf.OpenProgramOptions(VorgabeParentNode.Terminplaner.ToString(), "Ressourcen", "Gruppen", Nothing, True, Nothing, StartMode)
         Else
-            VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Terminplaner, "Personal/Arbeitsmittel", "Gruppen", True, Nothing, VorgabeBaumConfigFile.Ressourcen)
+            VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Terminplaner, "Personal/Arbeitsmittel", "Gruppen", True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigAdressenTerminplaner)
         End If
 
     End Sub
@@ -679,7 +686,7 @@ Public Class tpConnect
 
     End Function
 
-    Public Sub OpenTerminplanerShowTermin(ProjektId As Integer, LfdNr As Integer)
+    Public Sub OpenTerminplanerShowTermin(ProjektId As Integer, LfdNr As Integer) Implements ItpConnectProvider.OpenTerminplanerShowTermin
         Dim tm As tpTermin = tpConnect.GetTermin(ProjektId, LfdNr)
         Dim tpm As tpMain = tpConnect.OpenTerminplaner()
         Dim inv As New FormManagerInvoke(tpm)
@@ -730,7 +737,7 @@ Public Class tpConnect
     ''' <summary>
     ''' Aufruf des Terminplaners und Anlegen eines Termins aus einem Kundendienstauftrag
     ''' </summary>
-    Public Sub OpenTerminplanerTerminAnlegen_Kunde(KdNr As Integer, Beschreibung As String, Optional Datum As DateTime = #12/31/1899#)
+    Public Sub OpenTerminplanerTerminAnlegen_Kunde(KdNr As Integer, Beschreibung As String, Optional Datum As DateTime = #12/31/1899#) Implements ItpConnectProvider.OpenTerminplanerTerminAnlegen_Kunde
         Dim tmMain As tpMain = OpenTerminplaner()
         Dim inv As New FormManagerInvoke(tmMain)
         inv.RunInFormThread(New DelTerminAnlegenKunde(AddressOf TerminAnlegenKunde_MessageLoop), tmMain, KdNr, Beschreibung, UtilDate.NZ(Datum, Date.Today))

@@ -130,7 +130,7 @@ Public Class tpDruckenBestaetigung
     End Sub
 
     Private Sub btnAssistent_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAssistent.Click
-        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Einstellungen, "Einstellungen", "Wordvorlagen")
+        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Terminplaner, "Einstellungen", "Wordvorlagen")
         InitVorlagen = True
     End Sub
 

@@ -266,7 +266,7 @@ Partial Class tpDruckenEinsatzliste
         Me.grdAuswahl.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn45)
         Me.grdAuswahl.EvrovanDGVEditColumns = Nothing
         Me.grdAuswahl.EvrovanDGVRegistryKey = "tpEinsatzliste_GrdAuswahl"
-        Me.grdAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.MOVEWIDTHVISIBLE
+        Me.grdAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdAuswahl.TabIndex = 9
         '
         'BindingNavigatorCountItem
@@ -338,7 +338,7 @@ Partial Class tpDruckenEinsatzliste
         Me.dtpVon.Location = New System.Drawing.Point(43, 63)
         Me.dtpVon.Name = "dtpVon"
         Me.dtpVon.Size = New System.Drawing.Size(154, 20)
-        Me.dtpVon.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.SDTL_DATE
+        Me.dtpVon.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Tag
         Me.dtpVon.TabIndex = 16
         Me.dtpVon.Value = New Date(2009, 7, 28, 0, 0, 0, 0)
         Me.dtpVon.ValueChangedCallback = Nothing
@@ -351,7 +351,7 @@ Partial Class tpDruckenEinsatzliste
         Me.dtpBis.Location = New System.Drawing.Point(219, 63)
         Me.dtpBis.Name = "dtpBis"
         Me.dtpBis.Size = New System.Drawing.Size(154, 20)
-        Me.dtpBis.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.SDTL_DATE
+        Me.dtpBis.EvrovanDateTimePickerLevel = Quatero.Controls.EvrovanDateTimePicker.EvrovanDateTimeLevel.Tag
         Me.dtpBis.TabIndex = 15
         Me.dtpBis.Value = New Date(2009, 7, 28, 0, 0, 0, 0)
         Me.dtpBis.ValueChangedCallback = Nothing
@@ -518,7 +518,7 @@ Partial Class tpDruckenEinsatzliste
         Me.btnAktProj.Location = New System.Drawing.Point(190, 16)
         Me.btnAktProj.Name = "btnAktProj"
         Me.btnAktProj.Size = New System.Drawing.Size(26, 24)
-        Me.btnAktProj.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.ICON
+        Me.btnAktProj.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnAktProj.EvrovanClickOnEnter = False
         Me.btnAktProj.EvrovanImageKey = "Refresh"
         Me.btnAktProj.TabIndex = 18
@@ -575,7 +575,7 @@ Partial Class tpDruckenEinsatzliste
         Me.btnOutlook.Location = New System.Drawing.Point(284, 535)
         Me.btnOutlook.Name = "btnOutlook"
         Me.btnOutlook.Size = New System.Drawing.Size(105, 32)
-        Me.btnOutlook.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.TEXT_ICON
+        Me.btnOutlook.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOutlook.EvrovanClickOnEnter = False
         Me.btnOutlook.EvrovanImageKey = "Outlook"
         Me.btnOutlook.TabIndex = 22

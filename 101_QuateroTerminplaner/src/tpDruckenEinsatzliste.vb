@@ -60,14 +60,14 @@ Public Class tpDruckenEinsatzliste
         ' Neue Seite pro Monteur
         chkNeueSeiteProMonteur.Checked = RegistryBool.GetSetting(RegistrySection.TERMINPLANER, "Einsatzliste_NeueSeiteProMonteur", True)
         ' Lädt die verfügbaren Termintypen
-        Dim tabObjekte As DataTable = SqlConnector.GetData("SELECT TypID, Bezeichnung FROM pm_Objekttypen ORDER BY TypID")
+        Dim tabObjekte As DataTable = tpConnect.SqlConnector.GetData("SELECT TypID, Bezeichnung FROM pm_Objekttypen ORDER BY TypID")
         cmbObjekttypen.DataSource = tabObjekte
         cmbObjekttypen.DisplayMember = "Bezeichnung"
         cmbObjekttypen.ValueMember = "TypID"
         cmbObjekttypen.SelectedValue = RegistryStr.GetSetting(RegistrySection.TERMINPLANER, "TerminTyp_Start", 1)
 
         ' Lädt vorhandenen Terminarten
-        Dim tabTermin As DataTable = SqlConnector.GetData("SELECT ProjektID, Bezeichnung, Farbe FROM pm_Projekte ORDER BY Bezeichnung")
+        Dim tabTermin As DataTable = tpConnect.SqlConnector.GetData("SELECT ProjektID, Bezeichnung, Farbe FROM pm_Projekte ORDER BY Bezeichnung")
         cmbTerminarten.DataSource = tabTermin
         cmbTerminarten.DisplayMember = "Bezeichnung"
         cmbTerminarten.ValueMember = "ProjektID"
@@ -77,7 +77,7 @@ Public Class tpDruckenEinsatzliste
         cmbTerminarten.SelectedValue = Vorgabe.GetVorgabewert("Terminart_Start", 0)
 
         ' Lädt vorhandene Fahrtzonen
-        Dim tabFahrtzone As DataTable = SqlConnector.GetData("SELECT -1 As Nummer, '' As Bezeichnung UNION ALL SELECT FahrtZone.Nummer, FahrtZone.Bezeichnung FROM FahrtZone")
+        Dim tabFahrtzone As DataTable = tpConnect.SqlConnector.GetData("SELECT -1 As Nummer, '' As Bezeichnung UNION ALL SELECT FahrtZone.Nummer, FahrtZone.Bezeichnung FROM FahrtZone")
         cmbFahrtzone.DataSource = tabFahrtzone
         cmbFahrtzone.DisplayMember = "Bezeichnung"
         cmbFahrtzone.ValueMember = "Nummer"
@@ -217,7 +217,7 @@ Public Class tpDruckenEinsatzliste
         If Excel.CheckExcel Then
             ' Columns hidden in the grid are passed on, and the whole bound table is exported, not
             ' only the selected row. Nothing happens when CheckExcel fails.
-            Excel.InvisibleColsColl = grdAuswahl.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.VISIBLE)
+            Excel.InvisibleColsColl = grdAuswahl.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.DataPropertyName)
             Excel.NewWorkbook(Nothing)
             Excel.Export(bs.DataSource, True)
             Excel.Show()
@@ -366,7 +366,7 @@ Public Class tpDruckenEinsatzliste
             ' Laden aller relevanten Daten
             Dim Eingrenzung As DateRange = GetVonBis()
 
-            Cmd.Connection = SqlConnector.GetSqlCon
+            Cmd.Connection = tpConnect.SqlConnector.GetSqlCon
             ' The temporary table belongs to the connection's session. It is filled with the
             ' ticked resources before the procedure runs on the same command and connection.
             Cmd.CommandText = "CREATE TABLE #TEMP_RessAuswahl  ([RessourceId] [int] NOT NULL)"
@@ -393,9 +393,9 @@ Public Class tpDruckenEinsatzliste
             Cmd.Parameters.AddWithValue("@Terminart", UtilString.NZ(cmbTerminarten.SelectedValue, -1))
             Cmd.Parameters.AddWithValue("@Fahrtzone", UtilString.NZ(cmbFahrtzone.SelectedValue, -1))
             Cmd.Parameters.AddWithValue("@ProjektNr", Projekt)
-            Cmd.Parameters.AddWithValue("@RechnerId", SqlConnector.GetSqlComputerId)
+            Cmd.Parameters.AddWithValue("@RechnerId", tpConnect.SqlConnector.GetSqlComputerId)
 
-            bs.DataSource = SqlConnector.GetData(Cmd)
+            bs.DataSource = tpConnect.SqlConnector.GetData(Cmd)
 
             ' Anzeigen in einem Data-Grid
             grdAuswahl.DataSource = bs
@@ -433,7 +433,7 @@ Public Class tpDruckenEinsatzliste
             ' project still appear because of the LEFT JOIN.
             strSql = "SELECT TOP 100 Auftrag.AuftragNr AS Projekt, Projekte.Bezeichnung, Projekte.KundenSuchName AS Suchname, dbo.AB_GetStringFromStatus([Status]) As [Aktueller Status], Auftrag.RechnungNr AS Rechnung FROM Auftrag LEFT JOIN Projekte ON Auftrag.AuftragNr = Projekte.ProjektNr " & _
                      " ORDER BY Auftrag.AuftragNr DESC"
-            tab = SqlConnector.GetData(strSql)
+            tab = tpConnect.SqlConnector.GetData(strSql)
 
             ' Leeren
             cmbProjekt.Items.Clear()
@@ -459,7 +459,7 @@ Public Class tpDruckenEinsatzliste
             FormStyle = DrkEinsatzlisteLaufend
             FormRegistry = "EinsatzlisteLaufendVorlage"
         End If
-        cmbVorlage.DataSource = SqlConnector.GetData("SELECT f.FormNummer, f.VorlagenBez FROM Auftrag_Formular_Neu As f WHERE f.FormStatus=" & FormStyle)
+        cmbVorlage.DataSource = tpConnect.SqlConnector.GetData("SELECT f.FormNummer, f.VorlagenBez FROM Auftrag_Formular_Neu As f WHERE f.FormStatus=" & FormStyle)
         cmbVorlage.DisplayMember = "VorlagenBez"
         cmbVorlage.ValueMember = "FormNummer"
         ' Falls back to template 1 when nothing is stored for the group.

@@ -72,13 +72,13 @@ Public Class tpDruckenProvider
         Dim sqlcomhead As SqlCommand
 
         ' Vorlage Head
-        sqlcomhead = SqlConnector.CreateSqlCommand
+        sqlcomhead = tpConnect.SqlConnector.CreateSqlCommand
         ' Keep these head aliases identical to the ones Drucken_Einsatzliste selects for its head:
         ' Eingrenzung, RessourceId, Personal_Arbeitsmittel and AngestelltenNr.
         sqlcomhead.CommandText = "SELECT TOP 1 '01.07.2009 - 08.07.2009' As Eingrenzung, 8 As RessourceId," & _
                                  " 'Mustermann, Max' As [Personal_Arbeitsmittel], 10 As AngestelltenNr FROM Adressen"
 
-        Dim dt As DataTable = SqlConnector.GetData(sqlcomhead)
+        Dim dt As DataTable = tpConnect.SqlConnector.GetData(sqlcomhead)
         Dim dsHead As New DataSet
         dsHead.Tables.Add(dt)
 
@@ -99,7 +99,7 @@ Public Class tpDruckenProvider
         ' The command object is reused. The head table was already fetched, so changing
         ' CommandText no longer affects dt. The detail aliases must match the detail query in
         ' Drucken_Einsatzliste.
-        Dim dtDetail As DataTable = SqlConnector.GetData(sqlcomhead)
+        Dim dtDetail As DataTable = tpConnect.SqlConnector.GetData(sqlcomhead)
         Dim dsDetail As New DataSet
         dsDetail.Tables.Add(dtDetail)
 
@@ -129,8 +129,8 @@ Public Class tpDruckenProvider
         Dim RechnerId As String
 
         '--->
-        RechnerId = Replace(SqlConnector.GetSqlComputerId, "'", "''")
-        sqlcomHead = SqlConnector.CreateSqlCommand
+        RechnerId = Replace(tpConnect.SqlConnector.GetSqlComputerId, "'", "''")
+        sqlcomHead = tpConnect.SqlConnector.CreateSqlCommand
 
         ' Must run before the detail queries, which read TerminartRot, TerminartGelb and
         ' TerminartBlau from the same rows.
@@ -228,11 +228,11 @@ Public Class tpDruckenProvider
         Dim dsHead, dsDetail As DataSet
 
         ' Vorlage Head
-        sqlcomHead = SqlConnector.CreateSqlCommand
+        sqlcomHead = tpConnect.SqlConnector.CreateSqlCommand
         sqlcomHead.CommandText = "SELECT TOP 1 '01.07.2009 - 08.07.2009' As Eingrenzung" & _
                                  " FROM Adressen"
 
-        dtHead = SqlConnector.GetData(sqlcomHead)
+        dtHead = tpConnect.SqlConnector.GetData(sqlcomHead)
         dsHead = New DataSet
         dsHead.Tables.Add(dtHead)
 
@@ -250,7 +250,7 @@ Public Class tpDruckenProvider
                                  " 'Sachbearbeiter1' As Sachbearbeiter, " & _
                                  " 'A098373' As RegieAbANummer, 'W093334' As RegieWatNummer " & _
                                  " FROM [Adressen] "
-        dtDetail = SqlConnector.GetData(sqlcomHead)
+        dtDetail = tpConnect.SqlConnector.GetData(sqlcomHead)
         dsDetail = New DataSet
         dsDetail.Tables.Add(dtDetail)
 
@@ -277,8 +277,8 @@ Public Class tpDruckenProvider
         Dim Druck As clsDruckAllgemein
         Dim RechnerId As String
         '--->
-        RechnerId = Replace(SqlConnector.GetSqlComputerId, "'", "''")
-        sqlcomHead = SqlConnector.CreateSqlCommand
+        RechnerId = Replace(tpConnect.SqlConnector.GetSqlComputerId, "'", "''")
+        sqlcomHead = tpConnect.SqlConnector.CreateSqlCommand
 
         ' The colour columns must be filled before the detail query reads them.
         EinsatzlisteRGBEintragen()
@@ -346,7 +346,7 @@ Public Class tpDruckenProvider
     ''' &amp;HFFFFFF, giving 255, 255, 255.
     ''' </summary>
     Private Sub EinsatzlisteRGBEintragen()
-        Dim RechnerId As String = Replace(SqlConnector.GetSqlComputerId(), "'", "''")
+        Dim RechnerId As String = Replace(tpConnect.SqlConnector.GetSqlComputerId(), "'", "''")
         Dim c As Color
         Dim i As Integer
 
@@ -384,7 +384,7 @@ Public Class tpDruckenProvider
         Dim sqlcommand As SqlCommand
 
         ' Vorlage Head
-        sqlcommand = SqlConnector.CreateSqlCommand
+        sqlcommand = tpConnect.SqlConnector.CreateSqlCommand
         ' These aliases must match Drucken_Terminbestätigung exactly, including the dotted names
         ' in brackets. KdZuHaenden is spelled without an umlaut because the print query aliases
         ' KdZuHänden to it.
@@ -406,13 +406,13 @@ Public Class tpDruckenProvider
                                 " 'A098373' As [Regie.AbANummer], 'W093334' As [Regie.WatNummer] " & _
                                 " FROM [Adressen]"
 
-        Dim dt As DataTable = SqlConnector.GetData(sqlcommand)
+        Dim dt As DataTable = tpConnect.SqlConnector.GetData(sqlcommand)
         Dim dsHead As New DataSet
         dsHead.Tables.Add(dt)
 
         ' Vorlage Detail
         sqlcommand.CommandText = "SELECT TOP 1 'KeineDetails' As DetailDummy FROM Adressen"
-        Dim dtDetail As DataTable = SqlConnector.GetData(sqlcommand)
+        Dim dtDetail As DataTable = tpConnect.SqlConnector.GetData(sqlcommand)
         Dim dsDetail As New DataSet()
         dsDetail.Tables.Add(dtDetail)
 
@@ -445,8 +445,8 @@ Public Class tpDruckenProvider
         Dim RechnerId As String
 
         '--->
-        RechnerId = Replace(SqlConnector.GetSqlComputerId, "'", "''")
-        sqlcomHead = SqlConnector.CreateSqlCommand
+        RechnerId = Replace(tpConnect.SqlConnector.GetSqlComputerId, "'", "''")
+        sqlcomHead = tpConnect.SqlConnector.CreateSqlCommand
 
         dtGrid = tpConnect.SqlConnector.GetData( _
                             "SELECT ID" & _

@@ -46,7 +46,7 @@ Partial Class tpGKalenderAuthCodeEingabe
         Me.btnOK.Location = New System.Drawing.Point(566, 533)
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(96, 23)
-        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Default
+        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOK.EvrovanClickOnEnter = False
         Me.btnOK.EvrovanImageKey = Nothing
         Me.btnOK.TabIndex = 1
@@ -59,7 +59,7 @@ Partial Class tpGKalenderAuthCodeEingabe
         Me.btnAbbrechen.Location = New System.Drawing.Point(668, 533)
         Me.btnAbbrechen.Name = "btnAbbrechen"
         Me.btnAbbrechen.Size = New System.Drawing.Size(96, 23)
-        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Default
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAbbrechen.EvrovanClickOnEnter = False
         Me.btnAbbrechen.EvrovanImageKey = Nothing
         Me.btnAbbrechen.TabIndex = 2
@@ -130,7 +130,7 @@ Partial Class tpGKalenderAuthCodeEingabe
         Me.txtAuthCode.EvrovanDataBoundProzentBox = False
         Me.txtAuthCode.EvrovanFormatEnabled = False
         Me.txtAuthCode.EvrovanFormatString = "#,##0.00"
-        Me.txtAuthCode.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Währung
+        Me.txtAuthCode.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtAuthCode.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAuthCode.EvrovanOnFocusTextSelected = True
         Me.txtAuthCode.EvrovanProzentAusgabeAktivieren = False

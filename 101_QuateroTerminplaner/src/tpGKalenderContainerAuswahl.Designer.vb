@@ -199,7 +199,7 @@ Partial Public Class tpGKalenderContainerAuswahl
         Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = "tpGKalender_AbglAuswahlSplitter"
-        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterDistance
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.EvrovanSplitContainer1.EvrovanSplitterLineEnabled = True
         Me.EvrovanSplitContainer1.TabIndex = 25
         Me.EvrovanSplitContainer1.TabStop = False
@@ -315,7 +315,7 @@ Partial Public Class tpGKalenderContainerAuswahl
         Me.grdTermineAuswahl.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn14)
         Me.grdTermineAuswahl.EvrovanDGVEditColumns = Nothing
         Me.grdTermineAuswahl.EvrovanDGVRegistryKey = "ContainerAuswahl_grdTermineAuswahl"
-        Me.grdTermineAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.nothing
+        Me.grdTermineAuswahl.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdTermineAuswahl.EvrovanDGVStyle = True
         Me.grdTermineAuswahl.TabIndex = 0
         '
@@ -395,7 +395,7 @@ Partial Public Class tpGKalenderContainerAuswahl
         Me.txtGKGeändert.EvrovanDataBoundProzentBox = False
         Me.txtGKGeändert.EvrovanFormatEnabled = False
         Me.txtGKGeändert.EvrovanFormatString = "#,##0.00"
-        Me.txtGKGeändert.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NoFormat
+        Me.txtGKGeändert.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtGKGeändert.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGKGeändert.EvrovanOnFocusTextSelected = False
         Me.txtGKGeändert.EvrovanProzentAusgabeAktivieren = False
@@ -423,7 +423,7 @@ Partial Public Class tpGKalenderContainerAuswahl
         Me.txtGKKunde.EvrovanDataBoundProzentBox = False
         Me.txtGKKunde.EvrovanFormatEnabled = False
         Me.txtGKKunde.EvrovanFormatString = "#,##0.00"
-        Me.txtGKKunde.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NoFormat
+        Me.txtGKKunde.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtGKKunde.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGKKunde.EvrovanOnFocusTextSelected = False
         Me.txtGKKunde.EvrovanProzentAusgabeAktivieren = False
@@ -451,7 +451,7 @@ Partial Public Class tpGKalenderContainerAuswahl
         Me.txtGKEnde.EvrovanDataBoundProzentBox = False
         Me.txtGKEnde.EvrovanFormatEnabled = False
         Me.txtGKEnde.EvrovanFormatString = "#,##0.00"
-        Me.txtGKEnde.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NoFormat
+        Me.txtGKEnde.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtGKEnde.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGKEnde.EvrovanOnFocusTextSelected = False
         Me.txtGKEnde.EvrovanProzentAusgabeAktivieren = False
@@ -479,7 +479,7 @@ Partial Public Class tpGKalenderContainerAuswahl
         Me.txtGKAnfang.EvrovanDataBoundProzentBox = False
         Me.txtGKAnfang.EvrovanFormatEnabled = False
         Me.txtGKAnfang.EvrovanFormatString = "#,##0.00"
-        Me.txtGKAnfang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NoFormat
+        Me.txtGKAnfang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtGKAnfang.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGKAnfang.EvrovanOnFocusTextSelected = False
         Me.txtGKAnfang.EvrovanProzentAusgabeAktivieren = False
@@ -507,7 +507,7 @@ Partial Public Class tpGKalenderContainerAuswahl
         Me.txtGKBeschreibung.EvrovanDataBoundProzentBox = False
         Me.txtGKBeschreibung.EvrovanFormatEnabled = False
         Me.txtGKBeschreibung.EvrovanFormatString = "#,##0.00"
-        Me.txtGKBeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NoFormat
+        Me.txtGKBeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtGKBeschreibung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGKBeschreibung.EvrovanOnFocusTextSelected = False
         Me.txtGKBeschreibung.EvrovanProzentAusgabeAktivieren = False
@@ -535,7 +535,7 @@ Partial Public Class tpGKalenderContainerAuswahl
         Me.txtGKKalender.EvrovanDataBoundProzentBox = False
         Me.txtGKKalender.EvrovanFormatEnabled = False
         Me.txtGKKalender.EvrovanFormatString = "#,##0.00"
-        Me.txtGKKalender.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NoFormat
+        Me.txtGKKalender.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtGKKalender.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGKKalender.EvrovanOnFocusTextSelected = False
         Me.txtGKKalender.EvrovanProzentAusgabeAktivieren = False
@@ -630,7 +630,7 @@ Partial Public Class tpGKalenderContainerAuswahl
         Me.txtTPGeändert.EvrovanDataBoundProzentBox = False
         Me.txtTPGeändert.EvrovanFormatEnabled = False
         Me.txtTPGeändert.EvrovanFormatString = "#,##0.00"
-        Me.txtTPGeändert.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NoFormat
+        Me.txtTPGeändert.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtTPGeändert.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtTPGeändert.EvrovanOnFocusTextSelected = False
         Me.txtTPGeändert.EvrovanProzentAusgabeAktivieren = False
@@ -658,7 +658,7 @@ Partial Public Class tpGKalenderContainerAuswahl
         Me.txtTPKunde.EvrovanDataBoundProzentBox = False
         Me.txtTPKunde.EvrovanFormatEnabled = False
         Me.txtTPKunde.EvrovanFormatString = "#,##0.00"
-        Me.txtTPKunde.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NoFormat
+        Me.txtTPKunde.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtTPKunde.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtTPKunde.EvrovanOnFocusTextSelected = False
         Me.txtTPKunde.EvrovanProzentAusgabeAktivieren = False
@@ -686,7 +686,7 @@ Partial Public Class tpGKalenderContainerAuswahl
         Me.txtTPEnde.EvrovanDataBoundProzentBox = False
         Me.txtTPEnde.EvrovanFormatEnabled = False
         Me.txtTPEnde.EvrovanFormatString = "#,##0.00"
-        Me.txtTPEnde.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NoFormat
+        Me.txtTPEnde.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtTPEnde.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtTPEnde.EvrovanOnFocusTextSelected = False
         Me.txtTPEnde.EvrovanProzentAusgabeAktivieren = False
@@ -714,7 +714,7 @@ Partial Public Class tpGKalenderContainerAuswahl
         Me.txtTPAnfang.EvrovanDataBoundProzentBox = False
         Me.txtTPAnfang.EvrovanFormatEnabled = False
         Me.txtTPAnfang.EvrovanFormatString = "#,##0.00"
-        Me.txtTPAnfang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NoFormat
+        Me.txtTPAnfang.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtTPAnfang.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtTPAnfang.EvrovanOnFocusTextSelected = False
         Me.txtTPAnfang.EvrovanProzentAusgabeAktivieren = False
@@ -742,7 +742,7 @@ Partial Public Class tpGKalenderContainerAuswahl
         Me.txtTPBeschreibung.EvrovanDataBoundProzentBox = False
         Me.txtTPBeschreibung.EvrovanFormatEnabled = False
         Me.txtTPBeschreibung.EvrovanFormatString = "#,##0.00"
-        Me.txtTPBeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NoFormat
+        Me.txtTPBeschreibung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtTPBeschreibung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtTPBeschreibung.EvrovanOnFocusTextSelected = False
         Me.txtTPBeschreibung.EvrovanProzentAusgabeAktivieren = False
@@ -770,7 +770,7 @@ Partial Public Class tpGKalenderContainerAuswahl
         Me.txtTPKalender.EvrovanDataBoundProzentBox = False
         Me.txtTPKalender.EvrovanFormatEnabled = False
         Me.txtTPKalender.EvrovanFormatString = "#,##0.00"
-        Me.txtTPKalender.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NoFormat
+        Me.txtTPKalender.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtTPKalender.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtTPKalender.EvrovanOnFocusTextSelected = False
         Me.txtTPKalender.EvrovanProzentAusgabeAktivieren = False
@@ -1028,7 +1028,7 @@ Partial Public Class tpGKalenderContainerAuswahl
         Me.Name = "tpGKalenderContainerAuswahl"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.Effective
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.Text = "Termine abgleichen - Termin Auswahl"
         Me.grpTermineAuswahl.ResumeLayout(False)
         Me.EvrovanSplitContainer1.Panel1.ResumeLayout(False)

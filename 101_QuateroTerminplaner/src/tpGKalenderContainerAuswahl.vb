@@ -228,7 +228,7 @@ Public Class tpGKalenderContainerAuswahl
 
         If MeldID = GKalenderContainerTerminProvider.MeldungOption.GoogleKalenderGelöscht OrElse MeldID = GKalenderContainerTerminProvider.MeldungOption.TerminplanerGelöscht Then
             SetUnterschiedeMarkierung(False)
-            If MeldID <> GKalenderContainerTerminProvider.MeldungOption.Leer Then
+            If MeldID <> GKalenderContainerTerminProvider.MeldungOption.Ausgewählt Then
                 Me.btnTPLöschBestätigung.Visible = True
                 Me.btnTPLöschNicht.Visible = True
                 Me.btnGKLöschBestätigung.Visible = True

@@ -113,7 +113,7 @@ Partial Class tpGKalenderHistorie
         Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = "tpGKal_HistorieSplitter"
-        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.Position
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.EvrovanSplitContainer1.EvrovanSplitterLineEnabled = true
         Me.EvrovanSplitContainer1.TabIndex = 0
         '
@@ -163,7 +163,7 @@ Partial Class tpGKalenderHistorie
         Me.grdSyncsKopf.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn24)
         Me.grdSyncsKopf.EvrovanDGVEditColumns = Nothing
         Me.grdSyncsKopf.EvrovanDGVRegistryKey = "tpGKalHistorie_grdSyncsKopf"
-        Me.grdSyncsKopf.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Default
+        Me.grdSyncsKopf.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdSyncsKopf.EvrovanDGVStyle = true
         Me.grdSyncsKopf.TabIndex = 28
         '
@@ -319,7 +319,7 @@ Partial Class tpGKalenderHistorie
         Me.grdSyncDetailsTermine.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn27)
         Me.grdSyncDetailsTermine.EvrovanDGVEditColumns = Nothing
         Me.grdSyncDetailsTermine.EvrovanDGVRegistryKey = "tpGKalHistorie_grdSyncDetailsTermine"
-        Me.grdSyncDetailsTermine.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Default
+        Me.grdSyncDetailsTermine.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdSyncDetailsTermine.EvrovanDGVStyle = true
         Me.grdSyncDetailsTermine.TabIndex = 31
         '

@@ -104,7 +104,7 @@ Partial Class tpGKalenderKonfiguration
         Me.btnGoogleKontoEntfernen.Location = New System.Drawing.Point(6, 371)
         Me.btnGoogleKontoEntfernen.Name = "btnGoogleKontoEntfernen"
         Me.btnGoogleKontoEntfernen.Size = New System.Drawing.Size(265, 42)
-        Me.btnGoogleKontoEntfernen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normal
+        Me.btnGoogleKontoEntfernen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnGoogleKontoEntfernen.EvrovanClickOnEnter = False
         Me.btnGoogleKontoEntfernen.EvrovanImageKey = Nothing
         Me.btnGoogleKontoEntfernen.TabIndex = 19
@@ -148,12 +148,12 @@ Partial Class tpGKalenderKonfiguration
         Me.cmbKalGoogleIntervall.Size = New System.Drawing.Size(116, 21)
         Me.cmbKalGoogleIntervall.TabIndex = 85
         Me.cmbKalGoogleIntervall.Tag = "LokalAutoSync"
-        Me.cmbKalGoogleIntervall.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.[Integer]
+        Me.cmbKalGoogleIntervall.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbKalGoogleIntervall.VorgabeDefaultValue = "30"
         Me.cmbKalGoogleIntervall.VorgabeInfoText = "Zeitinterval in dem Termine mit Google synchronisiert werden."
         Me.cmbKalGoogleIntervall.VorgabeKey = "tpGKal_AutoSyncIntervallSec"
         Me.cmbKalGoogleIntervall.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.TerminPlaner
-        Me.cmbKalGoogleIntervall.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.System
+        Me.cmbKalGoogleIntervall.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkKalenderAkt
         '
@@ -170,7 +170,7 @@ Partial Class tpGKalenderKonfiguration
         Me.chkKalenderAkt.VorgabeInfoText = "Der Kalender wird in dem angegebenen Zeitinterval aktualisiert."
         Me.chkKalenderAkt.VorgabeKey = "RefreshTimerAktiv"
         Me.chkKalenderAkt.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.TerminPlaner
-        Me.chkKalenderAkt.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Benutzer
+        Me.chkKalenderAkt.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'cmbKalenderAktInterval
         '
@@ -182,12 +182,12 @@ Partial Class tpGKalenderKonfiguration
         Me.cmbKalenderAktInterval.Size = New System.Drawing.Size(60, 21)
         Me.cmbKalenderAktInterval.TabIndex = 83
         Me.cmbKalenderAktInterval.Tag = "LokalAutoSync"
-        Me.cmbKalenderAktInterval.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.String
+        Me.cmbKalenderAktInterval.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.cmbKalenderAktInterval.VorgabeDefaultValue = "10"
         Me.cmbKalenderAktInterval.VorgabeInfoText = "Zeitinterval der Kalenderaktualisierung."
         Me.cmbKalenderAktInterval.VorgabeKey = "RefreshTimerInterval"
         Me.cmbKalenderAktInterval.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.TerminPlaner
-        Me.cmbKalenderAktInterval.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Benutzer
+        Me.cmbKalenderAktInterval.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'lblIntervallInfo2
         '
@@ -223,7 +223,7 @@ Partial Class tpGKalenderKonfiguration
             "isierung aktiveren."
         Me.chkAutoSyncAktivierbar.VorgabeKey = "tpGKal_AutoSyncAktivierbar"
         Me.chkAutoSyncAktivierbar.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.chkAutoSyncAktivierbar.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.System
+        Me.chkAutoSyncAktivierbar.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanGroupBox2
         '

@@ -137,9 +137,9 @@ Public Class tpGKalenderKonfiguration
 
     Private Sub btnGoogleKontoEntfernen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGoogleKontoEntfernen.Click
 
-        Dim res As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Sind Sie sicher das Sie alle Verknüpfungen zu den Google Terminen und Kalendern entfernen möchten?", EvrovanMsgBoxStyle.YesNo, "Entfernen", "Abbrechen", "Google Konto Verknüpfung entfernen")
+        Dim res As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Sind Sie sicher das Sie alle Verknüpfungen zu den Google Terminen und Kalendern entfernen möchten?", EvrovanMsgBoxStyle.ButtonYesNo, "Entfernen", "Abbrechen", "Google Konto Verknüpfung entfernen")
         ' The links are removed only after the user confirms with Yes.
-        If res = EvrovanMsgBoxResult.Yes Then
+        If res = EvrovanMsgBoxResult.EvrovanYes Then
             tpGKalenderAbgleichProvider.GoogleKontoVerknüpfungEntfernen()
 
         End If

@@ -122,7 +122,7 @@ Partial Class tpGKalenderManager
     Me.Name = "tpGKalenderManager"
     Me.EvrovanFormBackupLeft = 15
     Me.EvrovanFormBackupTop = 15
-    Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.Nothing
+    Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
     Me.Text = "Google Kalender Manager"
     Me.Menue.ResumeLayout(false)
     Me.Menue.PerformLayout

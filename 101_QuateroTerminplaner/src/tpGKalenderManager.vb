@@ -58,7 +58,7 @@ Public Class tpGKalenderManager
 
     ' Checked on Shown rather than in New, so the window closes right after opening when the right
     ' is missing.
-    If ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.EloSitzplaner, True) = False Then
+    If ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Terminplaner, True) = False Then
       Me.Close()
     End If
 

@@ -83,7 +83,7 @@ Partial Class tpGKalenderMonteureKal
         Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = "tpGKalenderMonteureKal_Splitter1"
-        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.NotSet
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveNone
         Me.EvrovanSplitContainer1.TabIndex = 2
         '
         'EvrovanGroupBox1
@@ -130,7 +130,7 @@ Partial Class tpGKalenderMonteureKal
         Me.grdKalender.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn6)
         Me.grdKalender.EvrovanDGVEditColumns = Nothing
         Me.grdKalender.EvrovanDGVRegistryKey = "tpGKalenderMonteureKal_grdKalender"
-        Me.grdKalender.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NotSet
+        Me.grdKalender.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdKalender.EvrovanDGVStyle = True
         Me.grdKalender.TabIndex = 22
         '
@@ -141,7 +141,7 @@ Partial Class tpGKalenderMonteureKal
         Me.btnKalenderAbrufen.Location = New System.Drawing.Point(6, 24)
         Me.btnKalenderAbrufen.Name = "btnKalenderAbrufen"
         Me.btnKalenderAbrufen.Size = New System.Drawing.Size(245, 37)
-        Me.btnKalenderAbrufen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.NotSet
+        Me.btnKalenderAbrufen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnKalenderAbrufen.EvrovanClickOnEnter = False
         Me.btnKalenderAbrufen.EvrovanImageKey = Nothing
         Me.btnKalenderAbrufen.TabIndex = 21
@@ -256,7 +256,7 @@ Partial Class tpGKalenderMonteureKal
         Me.grdObjekte.EvrovanDGVColsNotInvisible = Nothing
         Me.grdObjekte.EvrovanDGVEditColumns = Nothing
         Me.grdObjekte.EvrovanDGVRegistryKey = "tpGKalenderMonteureKal_grdObjekte"
-        Me.grdObjekte.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NotSet
+        Me.grdObjekte.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdObjekte.EvrovanDGVShowColumnsMenue = False
         Me.grdObjekte.TabIndex = 23
         '

@@ -234,7 +234,7 @@ Public Class tpGKalenderMonteureKal
                 If Not UtilString.IsStringLeer(sGKalID) Then
                     ' The count in the prompt is the one loaded by the last ShowObjekte, not a
                     ' fresh query.
-                    If EvrovanMsgBox.Show("Wollen Sie wirklich die Google Kalender Zuordnung entfernen?" & vbCrLf & String.Format("Alle  {0}  Terminverbindungen gehen dann verloren!", iAnzahlGTermine), , "Zuordnung entfernen", "Abbrechen", "Achtung!") = EvrovanMsgBoxResult.Yes Then
+                    If EvrovanMsgBox.Show("Wollen Sie wirklich die Google Kalender Zuordnung entfernen?" & vbCrLf & String.Format("Alle  {0}  Terminverbindungen gehen dann verloren!", iAnzahlGTermine), EvrovanMsgBoxStyle.ButtonYesNoCustum, "Zuordnung entfernen", "Abbrechen", "Achtung!") = EvrovanMsgBoxResult.EvrovanYes Then
                         ' The log entry is written before the removal call, so it appears whatever
                         ' tpObjekt.GKalenderZuordnungEntfernen returns.
                         ProgLog.Anlegen(ProgLog.EvrovanModul.Terminplaner, String.Format("Google Kalender Zuordnung zu RessID {0} wurde gelöscht.", iRessID), ProgLog.Wichtigkeit.Kritisch)

@@ -88,7 +88,7 @@ Partial Class tpGKalenderTermine
             Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
             Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
             Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = "tpGKalenderTermine_Splitter1"
-            Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.RegistryWrite
+            Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
             Me.EvrovanSplitContainer1.TabIndex = 1
             '
             'EvrovanGroupBox1
@@ -147,7 +147,7 @@ Partial Class tpGKalenderTermine
             Me.btnErstübernahme.Location = New System.Drawing.Point(8, 441)
             Me.btnErstübernahme.Name = "btnErstübernahme"
             Me.btnErstübernahme.Size = New System.Drawing.Size(175, 32)
-            Me.btnErstübernahme.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+            Me.btnErstübernahme.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
             Me.btnErstübernahme.EvrovanClickOnEnter = False
             Me.btnErstübernahme.EvrovanImageKey = Nothing
             Me.btnErstübernahme.TabIndex = 28
@@ -192,7 +192,7 @@ Partial Class tpGKalenderTermine
             Me.btnTerminplanerLaden.Location = New System.Drawing.Point(8, 72)
             Me.btnTerminplanerLaden.Name = "btnTerminplanerLaden"
             Me.btnTerminplanerLaden.Size = New System.Drawing.Size(411, 23)
-            Me.btnTerminplanerLaden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+            Me.btnTerminplanerLaden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
             Me.btnTerminplanerLaden.EvrovanClickOnEnter = False
             Me.btnTerminplanerLaden.EvrovanImageKey = Nothing
             Me.btnTerminplanerLaden.TabIndex = 27
@@ -219,7 +219,7 @@ Partial Class tpGKalenderTermine
             Me.grdTpTermine.EvrovanDGVColsNotInvisible = Nothing
             Me.grdTpTermine.EvrovanDGVEditColumns = Nothing
             Me.grdTpTermine.EvrovanDGVRegistryKey = "tpGKalenderTermine_grdTpTermine"
-            Me.grdTpTermine.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NoSave
+            Me.grdTpTermine.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
             Me.grdTpTermine.EvrovanDGVStyle = True
             Me.grdTpTermine.TabIndex = 26
             '
@@ -299,7 +299,7 @@ Partial Class tpGKalenderTermine
             Me.btnGTermineImportieren.Location = New System.Drawing.Point(6, 441)
             Me.btnGTermineImportieren.Name = "btnGTermineImportieren"
             Me.btnGTermineImportieren.Size = New System.Drawing.Size(175, 32)
-            Me.btnGTermineImportieren.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+            Me.btnGTermineImportieren.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
             Me.btnGTermineImportieren.EvrovanClickOnEnter = False
             Me.btnGTermineImportieren.EvrovanImageKey = Nothing
             Me.btnGTermineImportieren.TabIndex = 29
@@ -326,7 +326,7 @@ Partial Class tpGKalenderTermine
             Me.grdGTermine.EvrovanDGVColsNotInvisible = Nothing
             Me.grdGTermine.EvrovanDGVEditColumns = Nothing
             Me.grdGTermine.EvrovanDGVRegistryKey = "tpGKalenderTermine_grdGTermine"
-            Me.grdGTermine.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NoSave
+            Me.grdGTermine.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
             Me.grdGTermine.EvrovanDGVStyle = True
             Me.grdGTermine.TabIndex = 24
             '
@@ -380,7 +380,7 @@ Partial Class tpGKalenderTermine
             Me.btnGTermineAbrufen.Location = New System.Drawing.Point(6, 72)
             Me.btnGTermineAbrufen.Name = "btnGTermineAbrufen"
             Me.btnGTermineAbrufen.Size = New System.Drawing.Size(416, 23)
-            Me.btnGTermineAbrufen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+            Me.btnGTermineAbrufen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
             Me.btnGTermineAbrufen.EvrovanClickOnEnter = False
             Me.btnGTermineAbrufen.EvrovanImageKey = Nothing
             Me.btnGTermineAbrufen.TabIndex = 0
@@ -395,7 +395,7 @@ Partial Class tpGKalenderTermine
             Me.btnAlleAbgleichen.Location = New System.Drawing.Point(8, 12)
             Me.btnAlleAbgleichen.Name = "btnAlleAbgleichen"
             Me.btnAlleAbgleichen.Size = New System.Drawing.Size(840, 32)
-            Me.btnAlleAbgleichen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+            Me.btnAlleAbgleichen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
             Me.btnAlleAbgleichen.EvrovanClickOnEnter = False
             Me.btnAlleAbgleichen.EvrovanImageKey = "Abgleich"
             Me.btnAlleAbgleichen.TabIndex = 2

@@ -76,8 +76,8 @@ Public Class tpGKalenderTermine
         ' again here.
         If bsTpTermine.Count > 0 Then
             Dim antwort As EvrovanMsgBoxResult
-            antwort = EvrovanMsgBox.Show(bsTpTermine.Count & " Termine in der Auswahl. Diese an Google übertragen?", EvrovanMsgBoxStyle.YesNo, "Übertragen", "Abbrechen", "Termine Erstübernahme")
-            If antwort = EvrovanMsgBoxResult.Yes Then
+            antwort = EvrovanMsgBox.Show(bsTpTermine.Count & " Termine in der Auswahl. Diese an Google übertragen?", EvrovanMsgBoxStyle.ButtonYesNo, "Übertragen", "Abbrechen", "Termine Erstübernahme")
+            If antwort = EvrovanMsgBoxResult.EvrovanYes Then
                 Me.Cursor = Cursors.WaitCursor
                 ' Zeitpunkt des Abgleichs speichern
                 GKalenderHistorieProvider.HistorieEintragAnlegen(GKalenderHistorieProvider.AbgleichAblauf.EinzelabgleichTerminplaner)

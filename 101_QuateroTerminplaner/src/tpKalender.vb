@@ -156,7 +156,7 @@ Public Class tpKalender
 
         ' Set last: the setter reads both scale controls and colors the grid cells, which need the
         ' rows and columns built above.
-        AnsichtTag = ansichtTag
+        Me.AnsichtTag = ansichtTag
     End Sub
 
     Overridable Sub Close()
@@ -851,9 +851,9 @@ verlasse:
             ' right check fails, or tpConnect reports the termin as locked for mobile. Nothing is
             ' written in that case.
             If EvrovanMsgBox.Show("Sie beabsichtigen einen Termin zu verschieben!",
-                               EvrovanMsgBoxStyle.YesNo + EvrovanMsgBoxStyle.Question,
-                               "Verschieben", "Nicht verschieben", "Terminkalender", "TerminVerschieben") <> EvrovanMsgBoxResult.Yes OrElse
-                    Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.TerminDruck, False) OrElse
+                               EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.PictureInformation,
+                               "Verschieben", "Nicht verschieben", "Terminkalender", "TerminVerschieben") <> EvrovanMsgBoxResult.EvrovanYes OrElse
+                    Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Terminplaner, False) OrElse
                     tpConnect.CheckIsMobilGesperrt(tmAuswahl.ProjektId, tmAuswahl.LfdNr, True) Then
 
                 tmAuswahl.Anfang = AnfangBackup
@@ -1075,7 +1075,7 @@ verlasse:
         If tmAuswahl Is Nothing Then Exit Sub
         ' Deleting needs the right and fails for termins locked for mobile use. Both checks run
         ' before anything is deleted.
-        If (Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.TerminDruck, True)) OrElse (tpConnect.CheckIsMobilGesperrt(tmAuswahl.ProjektId, tmAuswahl.LfdNr, True)) Then Exit Sub
+        If (Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Terminplaner, True)) OrElse (tpConnect.CheckIsMobilGesperrt(tmAuswahl.ProjektId, tmAuswahl.LfdNr, True)) Then Exit Sub
 
         ' The log entry below reads the termin's fields after deletion, from the object still in
         ' memory.
@@ -1085,7 +1085,7 @@ verlasse:
         ProgLog.Anlegen(ProgLog.EvrovanModul.Terminplaner, "Termin (über Kalender) gelöscht AnfangDatum:" & tmAuswahl.Anfang.ToShortDateString & " " & _
                         tmAuswahl.Anfang.ToShortTimeString & " KdNr: " & tmAuswahl.KdNr & " Beschr.:" & UtilString.NZLeft(tmAuswahl.Beschreibung, 100) & " Monteur:" & _
                         tmAuswahl.GetAngestelltenNr & _
-                        " LfdNr:" & tmAuswahl.LfdNr, ProgLog.Wichtigkeit.Normal)
+                        " LfdNr:" & tmAuswahl.LfdNr, ProgLog.Wichtigkeit.unkritisch)
 
         'Delegate nochmals die aktuelle Ansicht laden
         If Me.GetAnsichtArt = tpAnsichtArt.Tagesansicht Then
@@ -1131,9 +1131,9 @@ verlasse:
         If tmAuswahl Is Nothing Then Exit Sub
         'Abfrage u. Löschen einer Outlookverknüpfung
         If EvrovanMsgBox.Show("Outlookverknüpfung zum gewählten Termin wirklich entfernen?",
-                           EvrovanMsgBoxStyle.YesNo + EvrovanMsgBoxStyle.Exclamation + EvrovanMsgBoxStyle.DefaultButton2,
+                           EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.PictureExclamation + EvrovanMsgBoxStyle.DefaultButtonNo,
                            "Entfernen", "Nicht entfernen", "Terminkalender",
-                           "OutlookVerknEntf", "Achtung") = EvrovanMsgBoxResult.Yes Then
+                           "OutlookVerknEntf", "Achtung") = EvrovanMsgBoxResult.EvrovanYes Then
             If tmAuswahl.LöscheOutlookVerknüpfung() Then
             End If
         End If

@@ -55,7 +55,7 @@ Public Class tpKalenderMonat
 
         ' Set through the property so the month bounds used by TerminZeitenAnpassen are filled
         ' before the load calls.
-        AnsichtTag = ansichtTag
+        Me.AnsichtTag = ansichtTag
         m_CtlMonatSkala.SkalaTage = ScalaTage
 
         m_DataGridView = grdTermine
@@ -218,7 +218,7 @@ Public Class tpKalenderMonat
 
                 ' Anzahl Tage pro Termin ermitteln
                 tm.AnzahlTageImMonat = UtilDate.GetDaysInMonthOfRange(Me.AnsichtTag.Month, tm.Anfang, tm.Ende, ScalaTage)
-                tm.AnzahlTageImMonatInclSaSo = UtilDate.GetDaysInMonthOfRange(Me.AnsichtTag.Month, tm.Anfang, tm.Ende, tpKalenderMonatTage.all7)
+                tm.AnzahlTageImMonatInclSaSo = UtilDate.GetDaysInMonthOfRange(Me.AnsichtTag.Month, tm.Anfang, tm.Ende, UtilDateWochenTagtype.MontagBisSonntrag)
 
                 tm.RefreshTageZuTermin()
 

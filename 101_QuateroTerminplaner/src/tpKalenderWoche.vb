@@ -398,7 +398,7 @@ Public Class tpKalenderWoche
             tmAuswahl.Rectangle = RecAlt
             tmAuswahl.RowId = rowIdAlt
             tmAuswahl.RessourceId = tmAuswahl.RessourceIdBackup
-        ElseIf (EvrovanMsgBox.Show("Sie beabsichtigen einen Termin zu verschieben!", EvrovanMsgBoxStyle.NoYes, "Verschieben", "Nicht verschieben", "Terminkalender", "TerminVerschieben") <> EvrovanMsgBoxResult.Yes OrElse (Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.TerminVerschieben, False))) _
+        ElseIf (EvrovanMsgBox.Show("Sie beabsichtigen einen Termin zu verschieben!", EvrovanMsgBoxStyle.ButtonYesNo, "Verschieben", "Nicht verschieben", "Terminkalender", "TerminVerschieben") <> EvrovanMsgBoxResult.EvrovanYes OrElse (Not ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.TerminplanerTermineVerändern, False))) _
             OrElse tpConnect.CheckIsMobilGesperrt(tmAuswahl.ProjektId, tmAuswahl.LfdNr, True) Then
 
             tmAuswahl.Anfang = anfangAlt

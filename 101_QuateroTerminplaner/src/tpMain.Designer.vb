@@ -446,7 +446,7 @@ Partial Class tpMain
         Me.btnTerminfehler.Location = New System.Drawing.Point(10, 612)
         Me.btnTerminfehler.Name = "btnTerminfehler"
         Me.btnTerminfehler.Size = New System.Drawing.Size(26, 24)
-        Me.btnTerminfehler.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Klein16px
+        Me.btnTerminfehler.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnTerminfehler.EvrovanClickOnEnter = False
         Me.btnTerminfehler.EvrovanImageKey = "FlaggeRot"
         Me.btnTerminfehler.TabIndex = 13
@@ -506,7 +506,7 @@ Partial Class tpMain
         Me.TpSplitContainerMain.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.TpSplitContainerMain.EvrovanSCPanel2MinSize = 25
         Me.TpSplitContainerMain.EvrovanSCSplitterRegistryKey = "TpSplitContainerMain"
-        Me.TpSplitContainerMain.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.Windows
+        Me.TpSplitContainerMain.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.TpSplitContainerMain.EvrovanSplitterLineEnabled = True
         Me.TpSplitContainerMain.TabIndex = 17
         '
@@ -651,7 +651,7 @@ Partial Class tpMain
         Me.EvrovanFormBackupTop = -32
         Me.EvrovanFormHilfeAktiviert = True
         Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Terminplaner
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.PositionEinstellungenSpeichern
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPosition
         Me.Text = "Terminplaner"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox2.ResumeLayout(False)

@@ -43,7 +43,7 @@ Public Class tpMain
         ' Month view selects a whole month, up to 31 days, so a smaller limit would cut that
         ' range.
         ctlKalender.MaxSelectionCount = 31
-        Me.Text = "Terminplaner  -   Version vom " & Globals.VersionDatum.ToShortDateString
+        Me.Text = "Terminplaner  -   Version vom " & App.Globals.VersionDatum.ToShortDateString
         lblTitel.Text = Date.Today.ToLongDateString & " " & Feiertag.GetFeiertag(Date.Today).Bezeichnung
         If RegistryBool.GetSetting(RegistrySection.TerminPlaner, "TerminKWAnsicht", False) = True Then
             lblTitel.Text = "KW " & CStr(UtilDate.GetCalendarweek(Date.Today)) & "  -  " & lblTitel.Text
@@ -1111,7 +1111,7 @@ Public Class tpMain
     Private Sub LoadParkplatz()
         If RegistryBool.GetSetting(RegistrySection.TerminPlaner, "ParkplatzExtraFenster", False) Then
             ParkplatzForm = New tpParkplatz(Me)
-            ParkplatzForm.EvrovanFormWindowSaveOption = UtilFormWindowSaveOption.PositionEinstellungenSpeichern
+            ParkplatzForm.EvrovanFormWindowSaveOption = FormsCore.UtilFormWindowSaveOption.SaveWindowPosition
             ParkplatzForm.Show()
             ParkplatzForm.ShowParkplatzTermine()
             TabCtlMain.TabPages.Remove(TabPageParkplatz)
@@ -1119,10 +1119,10 @@ Public Class tpMain
 
         ' The service-due panel exists only with the Kundendienst module in full mode; otherwise
         ' its tab is removed.
-        If Vorgaben.VorgabeDouble.GetVorgabewert("EvrovanModul_Kundendienst", 10) = EvrovanModul.Kundendienst AndAlso ProgrammModus.ProgrammModulModus = ProgrammModulModusTyp.Vollmodus Then
+        If Vorgaben.VorgabeDouble.GetVorgabewert("EvrovanModul_Kundendienst", 10) = ProgLog.EvrovanModul.Kundendienst AndAlso App.ProgrammModus.ProgrammModulModus = ProgrammModulModusTyp.Vollmodus Then
             If RegistryBool.GetSetting(RegistrySection.TerminPlaner, "ParkplatzKDExtraFenster", False) Then
                 ParkplatzKDForm = New tpParkplatzKD(Me)
-                ParkplatzKDForm.EvrovanFormWindowSaveOption = UtilFormWindowSaveOption.PositionEinstellungenSpeichern
+                ParkplatzKDForm.EvrovanFormWindowSaveOption = FormsCore.UtilFormWindowSaveOption.SaveWindowPosition
                 ParkplatzKDForm.Show()
                 ParkplatzKDForm.ShowKundendienstTermine()
                 TabCtlMain.TabPages.Remove(TabPageKD)
@@ -1232,7 +1232,7 @@ Public Class tpMain
         SetGMenuAuswahlPicture()
         tpGKalenderAbgleichProvider.Abgleich_AutoSyncLokalAktiv = _GKalAutoAbgleich
         If _GKalAutoAbgleich AndAlso Not RegistryBool.GetSetting(RegistrySection.TerminPlaner, "RefreshTimerAktiv", False) Then
-            If EvrovanMsgBox.Show("Das automatische Kalender aktualsieren ist nicht aktiv. Für den automatischen Abgleich muss dieser aktiviert werden!", EvrovanMsgBoxStyle.YesNo Or EvrovanMsgBoxStyle.Exclamation, "Aktivieren", "Abbrechen", "Automatischer Terminabgleich") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Das automatische Kalender aktualsieren ist nicht aktiv. Für den automatischen Abgleich muss dieser aktiviert werden!", EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.PictureExclamation, "Aktivieren", "Abbrechen", "Automatischer Terminabgleich") = EvrovanMsgBoxResult.EvrovanYes Then
                 RegistryBool.SaveSetting(RegistrySection.TerminPlaner, "RefreshTimerAktiv", True)
                 StartRefreshTimer()
             Else
@@ -1293,9 +1293,9 @@ Public Class tpMain
         Dim Eintraege As Integer = MapsProvider.LocationsList.Count
         If Eintraege <= 0 Then Return True
         Dim result As EvrovanMsgBoxResult = EvrovanMsgBox.Show(String.Format("Es sind bereits {0} Standorte in der Kartenauswahl", Eintraege), _
-                                                         EvrovanMsgBoxStyle.YesNo, "Anhängen", "Neue Karte", "Kartenauswahl")
-        If result = EvrovanMsgBoxResult.Cancel Then Return False
-        If result = EvrovanMsgBoxResult.No Then
+                                                         EvrovanMsgBoxStyle.ButtonYesNo, "Anhängen", "Neue Karte", "Kartenauswahl")
+        If result = EvrovanMsgBoxResult.EvrovanCancel Then Return False
+        If result = EvrovanMsgBoxResult.EvrovanNo Then
             MapsProvider.NeueKarte()
             Maps_TypId_Fälligkeiten = -1
             Maps_TypId_Parkplatz = -1

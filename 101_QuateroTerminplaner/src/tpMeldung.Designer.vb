@@ -282,7 +282,7 @@ Partial Class tpMeldung
         Me.Name = "tpMeldung"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.PositionOnly
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPosition
         Me.Text = "Termin Erinnerung"
         Me.TopMost = True
         Me.Menue.ResumeLayout(False)

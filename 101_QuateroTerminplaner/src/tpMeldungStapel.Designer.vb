@@ -77,7 +77,7 @@ Partial Class tpMeldungStapel
         Me.grdTermine.EvrovanDGVColsNotInvisible = Nothing
         Me.grdTermine.EvrovanDGVEditColumns = Nothing
         Me.grdTermine.EvrovanDGVRegistryKey = ""
-        Me.grdTermine.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Columnwidth_Columnarrangement_and_Sorting
+        Me.grdTermine.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdTermine.EvrovanDGVStyle = True
         Me.grdTermine.TabIndex = 0
         '
@@ -345,7 +345,7 @@ Partial Class tpMeldungStapel
         Me.Name = "tpMeldungStapel"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.Position
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPosition
         Me.Text = "Termin Erinnerung"
         Me.TopMost = True
         CType(Me.grdTermine, System.ComponentModel.ISupportInitialize).EndInit()

@@ -47,7 +47,7 @@ Public Class tpMeldungStapel
     End Sub
 
     Public Sub EnableBlink()
-        FormBlinkProvider.FlashWindow(Me.Handle, FormBlinkProvider.FLASHMODE.FLASHW_TRAYCAPTION, 999, 1000)
+        FormBlinkProvider.FlashWindow(Me.Handle, FormBlinkProvider.FLASHMODE.FLASHW_ALL, 999, 1000)
     End Sub
 
     Private Sub DisableBlink()
@@ -205,7 +205,7 @@ Public Class tpMeldungStapel
 
         DisableBlink()
 
-        If EvrovanMsgBox.Show("Wirklich alle Erinnerungen ausblenden?", EvrovanMsgBoxStyle.YesNo, "Alle ausblenden", "Abbrechen", "TerminErin", "AlleErinAusb", "Bestätigung") = EvrovanMsgBoxResult.Yes Then
+        If EvrovanMsgBox.Show("Wirklich alle Erinnerungen ausblenden?", EvrovanMsgBoxStyle.ButtonYesNo, "Alle ausblenden", "Abbrechen", "TerminErin", "AlleErinAusb", "Bestätigung") = EvrovanMsgBoxResult.EvrovanYes Then
 
             Dim tb As DataTable = TryCast(grdTermine.DataSource, DataTable)
             If tb IsNot Nothing Then

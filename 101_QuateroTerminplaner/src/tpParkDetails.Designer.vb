@@ -67,7 +67,7 @@ Partial Class tpParkDetails
         Me.btnSpeichern.Location = New System.Drawing.Point(438, 416)
         Me.btnSpeichern.Name = "btnSpeichern"
         Me.btnSpeichern.Size = New System.Drawing.Size(107, 23)
-        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnSpeichern.EvrovanClickOnEnter = True
         Me.btnSpeichern.EvrovanImageKey = Nothing
         Me.btnSpeichern.TabIndex = 14
@@ -226,7 +226,7 @@ Partial Class tpParkDetails
         Me.txtKunde.EvrovanDataBoundProzentBox = False
         Me.txtKunde.EvrovanFormatEnabled = False
         Me.txtKunde.EvrovanFormatString = "#,##0.00"
-        Me.txtKunde.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Float
+        Me.txtKunde.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtKunde.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtKunde.EvrovanOnFocusTextSelected = False
         Me.txtKunde.EvrovanProzentAusgabeAktivieren = False
@@ -473,7 +473,7 @@ Partial Class tpParkDetails
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormTabWithEnterEnabled = True
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.AufXmlDatei
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.Text = "Parkplatz Termin"
         Me.grpEigenschaften.ResumeLayout(False)
         Me.grpEigenschaften.PerformLayout()

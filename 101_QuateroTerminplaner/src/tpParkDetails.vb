@@ -265,9 +265,9 @@ Public Partial Class tpParkDetails
                 ' written.
                 If Not UtilArray.HaveByteArraysSameValues(_ParkTerminZeitstempel, _ParkTermin.GetZeitstempel) Then
                     Dim rc As EvrovanMsgBoxResult
-                    rc = EvrovanMsgBox.Show("Der Termin wurde zwischenzeitlich von einem anderem Benutzer bearbeitet!", EvrovanMsgBoxStyle.YesNo, _
+                    rc = EvrovanMsgBox.Show("Der Termin wurde zwischenzeitlich von einem anderem Benutzer bearbeitet!", EvrovanMsgBoxStyle.ButtonYesNo, _
                                          "Überschreiben", "Abbrechen", "!!! Achtung !!!")
-                    If rc <> EvrovanMsgBoxResult.Yes Then Return
+                    If rc <> EvrovanMsgBoxResult.EvrovanYes Then Return
                 End If
             End If
 

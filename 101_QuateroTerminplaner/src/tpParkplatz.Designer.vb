@@ -107,7 +107,7 @@ Partial Class tpParkplatz
 		Me.btnParkSuche.Margin = New System.Windows.Forms.Padding(0, 3, 3, 3)
 		Me.btnParkSuche.Name = "btnParkSuche"
 		Me.btnParkSuche.Size = New System.Drawing.Size(26, 24)
-		Me.btnParkSuche.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+		Me.btnParkSuche.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
 		Me.btnParkSuche.EvrovanClickOnEnter = False
 		Me.btnParkSuche.EvrovanImageKey = "Suchen"
 		Me.btnParkSuche.TabIndex = 24
@@ -229,7 +229,7 @@ Partial Class tpParkplatz
 		Me.grdPark.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn26)
 		Me.grdPark.EvrovanDGVEditColumns = Nothing
 		Me.grdPark.EvrovanDGVRegistryKey = "tpMain_grdPark"
-		Me.grdPark.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+		Me.grdPark.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
 		Me.grdPark.EvrovanDGVStyle = True
 		Me.grdPark.TabIndex = 1
 		'
@@ -335,7 +335,7 @@ Partial Class tpParkplatz
 		Me.txtParkSuche.EvrovanDataBoundProzentBox = False
 		Me.txtParkSuche.EvrovanFormatEnabled = False
 		Me.txtParkSuche.EvrovanFormatString = "#,##0.00"
-		Me.txtParkSuche.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Number
+		Me.txtParkSuche.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
 		Me.txtParkSuche.EvrovanOnFocusCursorOnTextEnd = False
 		Me.txtParkSuche.EvrovanOnFocusTextSelected = False
 		Me.txtParkSuche.EvrovanProzentAusgabeAktivieren = False
@@ -363,7 +363,7 @@ Partial Class tpParkplatz
 		Me.btnPin.Margin = New System.Windows.Forms.Padding(0, 3, 3, 3)
 		Me.btnPin.Name = "btnPin"
 		Me.btnPin.Size = New System.Drawing.Size(26, 24)
-		Me.btnPin.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+		Me.btnPin.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
 		Me.btnPin.EvrovanClickOnEnter = False
 		Me.btnPin.EvrovanImageKey = "Pin"
 		Me.btnPin.TabIndex = 26

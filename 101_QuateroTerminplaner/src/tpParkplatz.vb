@@ -109,9 +109,9 @@ Public Class tpParkplatz
 		' The value saved under "ParkplatzExtraFenster" records whether the panel was floating
 		' when it closed.
 		If ExtraFenster = True Then
-			Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.None
+			Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
 		Else
-			Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.All
+			Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
 		End If
 		RegistryBool.SaveSetting(RegistrySection.Terminplaner, "ParkplatzExtraFenster", ExtraFenster)
 	End Sub
@@ -214,7 +214,7 @@ Public Class tpParkplatz
 
 		For Each Zeile As DataGridViewRow In Me.grdPark.SelectedRows
 			Dim Adr = New Adresse()
-			Adr.Gruppe = AdrGruppe.adrKunden
+			Adr.Gruppe = AdrGruppe.Kunde
 			' A customer number greater than 0 reads the address from the customer data. Otherwise
 			' the free-text address stored on the job is used.
 			Dim AdrNummer As Integer = UtilInt.NZ(Zeile.Cells("KundenNr").Value)
@@ -311,7 +311,7 @@ Public Class tpParkplatz
 
 		If Excel.CheckExcel = True Then
 
-			Excel.InvisibleColsColl = Me.grdPark.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.FieldNames)
+			Excel.InvisibleColsColl = Me.grdPark.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.DataPropertyName)
 
 			Excel.NewWorkbook(Nothing)
 			' CType requires the bound source to be a DataTable. The export takes the rows from
@@ -566,7 +566,7 @@ Public Class tpParkplatz
 			Exit Sub
 		End If
 
-		If EvrovanMsgBox.Show("Aktuellen Termin wirklich löschen?", EvrovanMsgBoxStyle.Question + EvrovanMsgBoxStyle.YesNo + EvrovanMsgBoxStyle.ButtonSet2, "Löschen", "Nicht löschen", "TerminPark", "Löschen", "Frage") = EvrovanMsgBoxResult.Yes Then
+		If EvrovanMsgBox.Show("Aktuellen Termin wirklich löschen?", EvrovanMsgBoxStyle.PictureInformation + EvrovanMsgBoxStyle.ButtonYesNo + EvrovanMsgBoxStyle.ButtonYesNoCustum, "Löschen", "Nicht löschen", "TerminPark", "Löschen", "Frage") = EvrovanMsgBoxResult.EvrovanYes Then
 			Dim Termin = New ParkplatzTermin(TerminId)
 			' The origin decides which source Löschen works on, so it must match the row.
 			If UtilControlsCore.GetProperty(Me.bsPark, "Herkunft") = "A" Then
@@ -589,7 +589,7 @@ Public Class tpParkplatz
 		' docked one becomes a separate window.
 		If Me.Parent Is Nothing Then
 			' in das Tab andocken
-			UtilForm.SaveWindow(Me, Quatero.Basis.Forms.UtilFormWindowSaveOption.None)
+			UtilForm.SaveWindow(Me, Quatero.Basis.Forms.UtilFormWindowSaveOption.SaveNone)
 			' Speichern vor dem Verschieben
 			Me.grdPark.SaveOptions()
 
@@ -712,7 +712,7 @@ Public Class tpParkplatz
 	Protected Sub popUp_AdresseMAPS_anzeigen_Click(sender As Object, e As EventArgs)
 		Dim KundenNr% = UtilControlsCore.GetPropertyInt(Me.bsPark, "KundenNr")
 		If KundenNr > 0 Then
-			Dim Adr = New Adresse(KundenNr, AdrGruppe.adrKunden)
+			Dim Adr = New Adresse(KundenNr, AdrGruppe.Kunde)
 			Adr.Nachlesen()
 			Adr.KarteAnzeigen()
 		End If
@@ -727,7 +727,7 @@ Public Class tpParkplatz
 	Protected Sub popUp_AdresseRoute_anzeigen_Click(sender As Object, e As EventArgs)
 		Dim KundenNr% = UtilControlsCore.GetPropertyInt(Me.bsPark, "KundenNr")
 		If KundenNr > 0 Then
-			Dim Adr = New Adresse(KundenNr, AdrGruppe.adrKunden)
+			Dim Adr = New Adresse(KundenNr, AdrGruppe.Kunde)
 			Adr.Nachlesen()
 			Adr.RouteAnzeigen()
 		End If
@@ -742,7 +742,7 @@ Public Class tpParkplatz
     Protected Sub popUp_TermineInDerNähe_Click(sender As Object, e As EventArgs)
         ' Adressobjekt vorbereiten
         Dim Adr = New Adresse
-        Adr.Gruppe = AdrGruppe.adrKunden
+        Adr.Gruppe = AdrGruppe.Kunde
         Adr.Nummer = UtilControlsCore.GetPropertyInt(Me.bsPark, "KundenNr")
         If Adr.Nummer > 0 Then
             Adr.Nachlesen()

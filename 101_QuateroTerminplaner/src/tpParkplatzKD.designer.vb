@@ -419,7 +419,7 @@ Partial Class tpParkplatzKD
         Me.grdKD.EvrovanDGVDefaultColumns.Add(KD_Col65)
         Me.grdKD.EvrovanDGVEditColumns = Nothing
         Me.grdKD.EvrovanDGVRegistryKey = "tpMain_grdKD"
-        Me.grdKD.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Rows
+        Me.grdKD.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdKD.EvrovanDGVStyle = true
         Me.grdKD.TabIndex = 1
         '
@@ -521,7 +521,7 @@ Partial Class tpParkplatzKD
         Me.btnMonatNächster.Location = New System.Drawing.Point(111, 3)
         Me.btnMonatNächster.Name = "btnMonatNächster"
         Me.btnMonatNächster.Size = New System.Drawing.Size(48, 30)
-        Me.btnMonatNächster.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnMonatNächster.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnMonatNächster.EvrovanClickOnEnter = false
         Me.btnMonatNächster.EvrovanImageKey = ""
         Me.btnMonatNächster.TabIndex = 31
@@ -534,7 +534,7 @@ Partial Class tpParkplatzKD
         Me.btnMonatÜbernächster.Location = New System.Drawing.Point(165, 3)
         Me.btnMonatÜbernächster.Name = "btnMonatÜbernächster"
         Me.btnMonatÜbernächster.Size = New System.Drawing.Size(48, 30)
-        Me.btnMonatÜbernächster.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnMonatÜbernächster.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnMonatÜbernächster.EvrovanClickOnEnter = false
         Me.btnMonatÜbernächster.EvrovanImageKey = ""
         Me.btnMonatÜbernächster.TabIndex = 30
@@ -548,7 +548,7 @@ Partial Class tpParkplatzKD
         Me.btnOffene.Location = New System.Drawing.Point(3, 3)
         Me.btnOffene.Name = "btnOffene"
         Me.btnOffene.Size = New System.Drawing.Size(48, 30)
-        Me.btnOffene.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnOffene.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOffene.EvrovanClickOnEnter = false
         Me.btnOffene.EvrovanImageKey = ""
         Me.btnOffene.TabIndex = 29
@@ -561,7 +561,7 @@ Partial Class tpParkplatzKD
         Me.btnMonatAktuell.Location = New System.Drawing.Point(57, 3)
         Me.btnMonatAktuell.Name = "btnMonatAktuell"
         Me.btnMonatAktuell.Size = New System.Drawing.Size(48, 30)
-        Me.btnMonatAktuell.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnMonatAktuell.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnMonatAktuell.EvrovanClickOnEnter = false
         Me.btnMonatAktuell.EvrovanImageKey = ""
         Me.btnMonatAktuell.TabIndex = 28
@@ -575,7 +575,7 @@ Partial Class tpParkplatzKD
         Me.btnPin.Margin = New System.Windows.Forms.Padding(0, 3, 3, 3)
         Me.btnPin.Name = "btnPin"
         Me.btnPin.Size = New System.Drawing.Size(26, 24)
-        Me.btnPin.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnPin.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnPin.EvrovanClickOnEnter = false
         Me.btnPin.EvrovanImageKey = "Pin"
         Me.btnPin.TabIndex = 26

@@ -96,9 +96,9 @@ Public Class tpParkplatzKD
     Private Sub SetFormSaveOptionen(ExtraFenster As Boolean) 
 
         If ExtraFenster Then
-            EvrovanFormWindowSaveOption = Basis.FormsCore.UtilFormWindowSaveOption.DefaultMaxSize
+            EvrovanFormWindowSaveOption = Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Else
-            EvrovanFormWindowSaveOption = Basis.FormsCore.UtilFormWindowSaveOption.None
+            EvrovanFormWindowSaveOption = Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         End If
 
         RegistryBool.SaveSetting(RegistrySection.tpMainSetting, "ParkplatzKDExtraFenster", ExtraFenster)
@@ -183,7 +183,7 @@ Public Class tpParkplatzKD
         For Each Row As DataGridViewRow in grdKD.SelectedRows
             Dim AdrNummer As Integer = UtilInt.NZ(Row.Cells("KdNr").Value)
             If AdrNummer > 0 Then
-                Dim Adr As New Adresse(AdrNummer, AdrGruppe.Kunden)
+                Dim Adr As New Adresse(AdrNummer, AdrGruppe.Kunde)
                 Adr.Nachlesen()
                 Dim NewLoc As New MapsLocation()
                 NewLoc.Adr = Adr
@@ -269,9 +269,9 @@ Public Class tpParkplatzKD
 
         ' Both due dates are exported as real date values with a fixed day.month.year format, so
         ' Excel can sort them.
-        formatoption = New Basis.ExcelConFeldFormat("Fälligkeit", "dd.MM.yyyy", UtilDatentyp.DateTime)
+        formatoption = New Basis.ExcelConFeldFormat("Fälligkeit", "dd.MM.yyyy", UtilDatentyp.TypDate)
         formatColl.Add(formatoption)
-        formatoption = New Basis.ExcelConFeldFormat("Neue_Fälligkeit", "dd.MM.yyyy", UtilDatentyp.DateTime)
+        formatoption = New Basis.ExcelConFeldFormat("Neue_Fälligkeit", "dd.MM.yyyy", UtilDatentyp.TypDate)
         formatColl.Add(formatoption)
         expCon.FeldFormatColl = formatColl
 
@@ -388,8 +388,8 @@ Public Class tpParkplatzKD
 
         'Kundendiensttermine holen, Liste anzeigen
         Dim KDStapelProvider As New KDStapelProvider()
-        KDStapelProvider.KD_Arbeitsaufträge_StapelErzeugen(KDStapelProvider.KDStapelVerwendung.Paralell, KDStapelProvider.KDStapelFilterTyp.Fälligkeiten, KDStapelProvider.KDStapelFilterFälligTyp.AufidealeTerminierung, Filter, False, KDStapelProvider.KDStapelErstellenOption.Standard)
-        bsKD.DataSource = KDStapelProvider.KD_GetArbeitsaufträgeStapelView(KDStapelProvider.KDStapelErstellenOption.Standard)
+        KDStapelProvider.KD_Arbeitsaufträge_StapelErzeugen(KDStapelProvider.KDStapelVerwendung.OffeneFälligkeiten, KDStapelProvider.KDStapelFilterTyp.WartungsAufträgeNachFälligkeit, KDStapelProvider.KDStapelFilterFälligTyp.NurWartung, Filter, False, KDStapelProvider.KDStapelErstellenOption.TabelleTerminContainer)
+        bsKD.DataSource = KDStapelProvider.KD_GetArbeitsaufträgeStapelView(KDStapelProvider.KDStapelErstellenOption.TabelleTerminContainer)
         bNavKD.BindingSource = bsKD
         ' The tall row template leaves room for the wrapped text in the three columns set below.
         grdKD.RowTemplate.Height = 54
@@ -461,8 +461,8 @@ Public Class tpParkplatzKD
     ''' </summary>
     Private Sub AusstattungAnzeigen(AdrNummer As Integer, AusstattungsNr As Integer)
 
-        Dim Adr As New Adresse(AdrNummer, AdrGruppe.Kunden)
-        Dim BaumID As Integer = KDBaumProviderBasis.GetBaumIDFromObjectID(KDObjectTyp.Einrichtung, AusstattungsNr)
+        Dim Adr As New Adresse(AdrNummer, AdrGruppe.Kunde)
+        Dim BaumID As Integer = KDBaumProviderBasis.GetBaumIDFromObjectID(KDObjectTyp.Beschreibung, AusstattungsNr)
 
         ' A tree ID of 0 or less means the equipment was not found.
         If BaumID <= 0 Then
@@ -491,7 +491,7 @@ Public Class tpParkplatzKD
         If Parent Is Nothing Then
             ' The floating window position is saved before docking, so RestoreWindow can reopen it
             ' in the same place later.
-            UtilForm.SaveWindow(Me, Basis.Forms.UtilFormWindowSaveOption.DefaultMaxSize)
+            UtilForm.SaveWindow(Me, Basis.Forms.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize)
             _MainForm.TabCtlMain.TabPages.Add(_MainForm.TabPageKD)
             EvrovanFormAutoBackColorEnabled = False
             BackColor = Color.Transparent
@@ -569,7 +569,7 @@ Public Class tpParkplatzKD
         Dim AdrNummer As Integer = UtilControlsCore.GetPropertyInt(bsKD, "KdNr")
 
         If AdrNummer <= 0 Then Exit Sub
-        Dim Adr As New Adresse(AdrNummer, AdrGruppe.Kunden)
+        Dim Adr As New Adresse(AdrNummer, AdrGruppe.Kunde)
         Adr.Nachlesen()
         Adr.KarteAnzeigen()
 
@@ -580,7 +580,7 @@ Public Class tpParkplatzKD
         Dim AdrNummer As Integer = UtilControlsCore.GetPropertyInt(bsKD, "KdNr")
 
         If AdrNummer <= 0 Then Exit Sub
-        Dim Adr As New Adresse(AdrNummer, AdrGruppe.Kunden)
+        Dim Adr As New Adresse(AdrNummer, AdrGruppe.Kunde)
         Adr.Nachlesen()
         Adr.RouteAnzeigen()
 
@@ -589,7 +589,7 @@ Public Class tpParkplatzKD
     Protected Sub popUp_TermineInDerNähe_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Dim Adr As New Adresse
-        Adr.Gruppe = AdrGruppe.Kunden
+        Adr.Gruppe = AdrGruppe.Kunde
         Adr.Nummer = UtilControlsCore.GetPropertyInt(bsKD, "KdNr")
 
         ' The address data is read only after the number is known to be valid.

@@ -38,7 +38,7 @@ Public Class tpPrint
             ' Controls(1) is the preview's toolstrip and Items(0) its own print button; it is
             ' hidden and replaced so that printing first goes through the printer dialog.
             CType(CType(printPrevDialog.Controls(1), System.Windows.Forms.ToolStrip).Items(0), Global.System.Windows.Forms.ToolStripButton).Visible = False
-            PrintButton = New ToolStripButton("Drucken", CType(Bilder, Basis.FormsCore.BilderCore).GetMenueImage("Drucken"), New EventHandler(AddressOf ToolStripButtonDrucken_Click))
+            PrintButton = New ToolStripButton("Drucken", CType(App.Bilder, Basis.FormsCore.BilderCore).GetMenueImage("Drucken"), New EventHandler(AddressOf ToolStripButtonDrucken_Click))
             PrintButton.DisplayStyle = ToolStripItemDisplayStyle.Image
             CType(printPrevDialog.Controls(1), System.Windows.Forms.ToolStrip).Items.Insert(0, PrintButton)
         Catch ex As Exception

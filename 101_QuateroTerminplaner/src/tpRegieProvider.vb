@@ -99,7 +99,7 @@ Public Class tpRegieProvider
 
         Dim VorgangNr As String
 
-        Dim suc = RegieAuftrag.VorgangAnlegen(Quatero.RegieDaten.RegieAuftrag.RegieArten.KleinteileBBD,
+        Dim suc = RegieAuftrag.VorgangAnlegen(Quatero.RegieDaten.RegieAuftrag.RegieArten.Arbeitsauftrag,
                                                       VorgangNr, "",
                                                       False, "",
                                                       RechnungsAdr,
@@ -122,7 +122,7 @@ Public Class tpRegieProvider
             If MeldungAusgeben Then
                 sm.Show(String.Format("Auftrag '{0}' wurde erfolgreich angelegt.",
                                        tm.VorgangNr),
-                                       Basis.Forms.EvrovanMsgBoxStyle.EvrovanMsgBox_Ausrufungszeichen Or Basis.Forms.EvrovanMsgBoxStyle.EvrovanMsgBox_OK, "", "", "Terminplaner", "AuftragAnlegenOK", "Terminplaner - Auftrag Anlegen")
+                                       Basis.Forms.EvrovanMsgBoxStyle.PictureExclamation Or Basis.Forms.EvrovanMsgBoxStyle.ButtonOKOnly, "", "", "Terminplaner", "AuftragAnlegenOK", "Terminplaner - Auftrag Anlegen")
             End If
 
 

@@ -58,7 +58,7 @@ Partial Class tpSuche
         Me.grdSuche.EvrovanDGVColsNotInvisible = Nothing
         Me.grdSuche.EvrovanDGVEditColumns = Nothing
         Me.grdSuche.EvrovanDGVRegistryKey = "Tp_SucheGrid"
-        Me.grdSuche.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.GrideinstellungenSpeichernNeinFrage
+        Me.grdSuche.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdSuche.TabIndex = 0
         '
         'Label1

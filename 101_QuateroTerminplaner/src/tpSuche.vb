@@ -100,8 +100,8 @@ Public Class tpSuche
             ' still read them from the row.
             Me.grdSuche.Columns("ProjektId").Visible = False
             Me.grdSuche.Columns("LfdNr").Visible = False
-            Me.grdSuche.SetColumnFormat("Anfang", EvrovanDataGridViewColumnFormat.DatumUndZeit)
-            Me.grdSuche.SetColumnFormat("Ende", EvrovanDataGridViewColumnFormat.DatumUndZeit)
+            Me.grdSuche.SetColumnFormat("Anfang", EvrovanDataGridViewColumnFormat.DatumZeit)
+            Me.grdSuche.SetColumnFormat("Ende", EvrovanDataGridViewColumnFormat.DatumZeit)
 
             Me.bNavErgebnis.BindingSource = Me.bs
         Catch ex As Exception
@@ -154,7 +154,7 @@ Public Class tpSuche
         If ex.CheckExcel() = False Then
             Exit Sub
         End If
-        ex.InvisibleColsColl = grdSuche.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.SichtbareColumnNameKommasepariert)
+        ex.InvisibleColsColl = grdSuche.GetInVisibleColumnNames(EvrovanDataGridViewGetColumnNamesResult.DataPropertyName)
 
         ex.NewWorkbook(Nothing)
         ' The whole result table is exported, with the columns that are hidden in the grid passed
@@ -165,7 +165,7 @@ Public Class tpSuche
     End Sub
     Private Sub TerminLoeschen()
         ' The permission check comes first, so no data is read for users who may not delete.
-        If Basis.ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.Termin_TerminLoeschen, True) = False Then
+        If Basis.ZugriffRecht.Berechtigt(ZugriffRecht.ZurgriffsRechtTyp.TerminplanerTermineVerändern, True) = False Then
             Exit Sub
         End If
 
@@ -188,7 +188,7 @@ Public Class tpSuche
             If tp.TerminLoeschen(True) = True Then
                 ' Logged only after a successful delete, with the description cut to 100
                 ' characters.
-                ProgLog.Anlegen(ProgLog.EvrovanModul.Termin, "Termin (über Suche) AnfangDatum:" & tp.Anfang.ToShortDateString & " " & tp.Anfang.ToShortTimeString & " KdNr: " & CStr(tp.KdNr) & " Beschr.:" & UtilString.NZLeft(tp.Beschreibung, 100) & " Monteur:" & CStr(tp.GetAngestelltenNr) & " LfdNr:" & CStr(tp.LfdNr), ProgLog.Wichtigkeit.Normal)
+                ProgLog.Anlegen(ProgLog.EvrovanModul.Terminplaner, "Termin (über Suche) AnfangDatum:" & tp.Anfang.ToShortDateString & " " & tp.Anfang.ToShortTimeString & " KdNr: " & CStr(tp.KdNr) & " Beschr.:" & UtilString.NZLeft(tp.Beschreibung, 100) & " Monteur:" & CStr(tp.GetAngestelltenNr) & " LfdNr:" & CStr(tp.LfdNr), ProgLog.Wichtigkeit.unkritisch)
                 ' Searching again removes the deleted row from the list.
                 Me.Suchen()
             End If

@@ -624,7 +624,7 @@ Public Class tpTermin
         " VALUES(@RessourceId, @ProjektId, @LfdNr, @RessDadId, @EventID)"
 
         ' ## Falls es sich bei dem Terminauftraggeber um eine Gruppe handelt den Gruppeneintrag (ID=4) speichern 
-        If tpObjekt.GetTypId(t.RessourceId) = Allgemein.tpObjekttypId.Gruppen Then
+        If tpObjekt.GetTypId(t.RessourceId) = Allgemein.tpObjekttypId.Gruppe Then
             ' The INSERT text set above serves both the group row and every object row; only the
             ' parameters change. The group row itself gets RessDadId -1.
             GruppenMitglieder = tpObjekt.GetGruppe(t.RessourceId)
@@ -1076,7 +1076,7 @@ Public Class tpTermin
     Private Function GetABATerminMonteuerBezeichnung(ByVal HauptObjekt As tpObjekt, ByVal Objekte() As tpObjekt)
         Dim Monteur As String = ""
 
-        If HauptObjekt.TypId = Allgemein.tpObjekttypId.Gruppen Then
+        If HauptObjekt.TypId = Allgemein.tpObjekttypId.Gruppe Then
             Monteur &= HauptObjekt.Bezeichnung
             If Not Objekte Is Nothing Then Monteur &= ", "
         End If
@@ -1194,11 +1194,11 @@ Public Class tpTermin
             If Not SerienId = 0 Then
                 ' Only the Yes answer moves this appointment; No and Cancel leave everything
                 ' unchanged. The rest of the series is not touched.
-                Ok = Show("Der Termin ist ein Serientermin!", EvrovanMsgBoxStyle.ThreeButtons_YesNoCancel Or EvrovanMsgBoxStyle.Button3IsDefaultButton, _
+                Ok = Show("Der Termin ist ein Serientermin!", EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.DefaultButtonNo, _
                            "Nur diesen Termin verschieben", "Abbrechen", "TerminKalenderTermin", "SerieVerschieben")
-                If Ok = EvrovanMsgBoxResult.NoButton Then
+                If Ok = EvrovanMsgBoxResult.EvrovanNo Then
                     Exit Sub
-                ElseIf Ok = EvrovanMsgBoxResult.CancelButton Then
+                ElseIf Ok = EvrovanMsgBoxResult.EvrovanCancel Then
                     Exit Sub
                 End If
             End If
@@ -1223,7 +1223,7 @@ Public Class tpTermin
             cmd.ExecuteNonQuery()
 
             'Wenn der Termin verschoben ist, wird bei Google Kalender die Zeile markiert
-            If tpObjekt.GetTypId(RessourceIdBackup) = Allgemein.tpObjekttypId.Gruppen Then
+            If tpObjekt.GetTypId(RessourceIdBackup) = Allgemein.tpObjekttypId.Gruppe Then
                 ' The previous resource was a group. A Google deletion entry is written for it,
                 ' and its member rows (RessDADID = old group) are deleted. The members of the new
                 ' RessourceId are then inserted with it as RessDadId.
@@ -1276,7 +1276,7 @@ Public Class tpTermin
             If InOutlookVorhanden() Then
                 ' Outlook is changed only after the user agrees. TerminNachOutlook(False) then
                 ' replaces the existing item without asking again.
-                If Show("Der Termin existiert auch In einem Outlookkalender!", EvrovanMsgBoxStyle.YesNo, "Anpassen", "Nicht anpassen", "TerminDragDrop", "OutlookVerschieb", "Hinweis") = EvrovanMsgBoxResult.YesButton Then
+                If Show("Der Termin existiert auch In einem Outlookkalender!", EvrovanMsgBoxStyle.ButtonYesNo, "Anpassen", "Nicht anpassen", "TerminDragDrop", "OutlookVerschieb", "Hinweis") = EvrovanMsgBoxResult.EvrovanYes Then
                     TerminNachOutlook(False)
                 End If
             End If
@@ -1620,7 +1620,7 @@ Public Class tpTermin
         ' is asked first and can cancel.
         If existsOutlookTermin Then
             If ÜberschreibenMeldungAusgeben Then
-                If Show("Termin bereits in Outlook vorhanden!", EvrovanMsgBoxStyle.YesNo, "Überschreiben", "Abbrechen", "OutlookTermin", "Überschr.", "Hinweis") = EvrovanMsgBoxResult.YesButton Then
+                If Show("Termin bereits in Outlook vorhanden!", EvrovanMsgBoxStyle.ButtonYesNo, "Überschreiben", "Abbrechen", "OutlookTermin", "Überschr.", "Hinweis") = EvrovanMsgBoxResult.EvrovanYes Then
                     oOutlook.OutlookTerminLöschen(TerminId)
                 Else
                     Return False

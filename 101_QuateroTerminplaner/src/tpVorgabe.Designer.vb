@@ -110,12 +110,12 @@ Partial Class tpVorgabe
         Me.cmbFälligkeitenTerminart.Name = "cmbFälligkeitenTerminart"
         Me.cmbFälligkeitenTerminart.Size = New System.Drawing.Size(185, 21)
         Me.cmbFälligkeitenTerminart.TabIndex = 37
-        Me.cmbFälligkeitenTerminart.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.SelectedValue
+        Me.cmbFälligkeitenTerminart.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbFälligkeitenTerminart.VorgabeDefaultValue = "1"
         Me.cmbFälligkeitenTerminart.VorgabeInfoText = "Terminart die vorgeschlagen werden soll beim Anlegen eines neuen Fälligkeiten Termins."
         Me.cmbFälligkeitenTerminart.VorgabeKey = "TerminartFälligkeiten"
         Me.cmbFälligkeitenTerminart.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.cmbFälligkeitenTerminart.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Global
+        Me.cmbFälligkeitenTerminart.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label18
         '
@@ -147,7 +147,7 @@ Partial Class tpVorgabe
         Me.chkTpBestätigungWord.VorgabeInfoText = "Soll die Terminbestätigung über eine Wordvorlage gedruckt werden. Anderfalls wird über eine Druckengine Vorlage gedruckt."
         Me.chkTpBestätigungWord.VorgabeKey = "TpDruckBestätWordAktiv"
         Me.chkTpBestätigungWord.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.chkTpBestätigungWord.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Global
+        Me.chkTpBestätigungWord.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label19
         '
@@ -170,7 +170,7 @@ Partial Class tpVorgabe
         Me.VorgabeCheckBox3.VorgabeInfoText = "Wenn ein Termin auf einem Mobilem Gerät ist, dann kann bei aktiv dieser nicht verändert werden."
         Me.VorgabeCheckBox3.VorgabeKey = "TermineMobilGesperrt"
         Me.VorgabeCheckBox3.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Global
+        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label16
         '
@@ -193,7 +193,7 @@ Partial Class tpVorgabe
         Me.VorgabeCheckBox2.VorgabeInfoText = "Der Kalender für den Outlook-Terminexport wird über den ausgewählten Kalender der Terminart bestimmt und nicht über den Personalkalender."
         Me.VorgabeCheckBox2.VorgabeKey = "KT_OutlookÜberTerminart"
         Me.VorgabeCheckBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Global
+        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'cmbTerminAnzeigeText
         '
@@ -203,12 +203,12 @@ Partial Class tpVorgabe
         Me.cmbTerminAnzeigeText.Name = "cmbTerminAnzeigeText"
         Me.cmbTerminAnzeigeText.Size = New System.Drawing.Size(185, 21)
         Me.cmbTerminAnzeigeText.TabIndex = 27
-        Me.cmbTerminAnzeigeText.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.SelectedValue
+        Me.cmbTerminAnzeigeText.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbTerminAnzeigeText.VorgabeDefaultValue = "0"
         Me.cmbTerminAnzeigeText.VorgabeInfoText = "Bestimmt welche Daten am Termin in der Vorschau angezeigt werden sollen."
         Me.cmbTerminAnzeigeText.VorgabeKey = "TerminAnzeigeText"
         Me.cmbTerminAnzeigeText.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.cmbTerminAnzeigeText.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Global
+        Me.cmbTerminAnzeigeText.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label14
         '
@@ -240,7 +240,7 @@ Partial Class tpVorgabe
         Me.VorgabeCheckBox1.VorgabeInfoText = "Beim löschen eines Termins wird der dazugehörige Outlooktermin gelöscht."
         Me.VorgabeCheckBox1.VorgabeKey = "TerminOutlookMitLoeschen"
         Me.VorgabeCheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Global
+        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label10
         '
@@ -265,7 +265,7 @@ Partial Class tpVorgabe
         Me.chkTerminanzeigeKdNr.VorgabeInfoText = "Bei Auswahl wird immer die Bemerkung als Anzeigetext zum Termin genommen und  nicht  die Kundeninformation."
         Me.chkTerminanzeigeKdNr.VorgabeKey = "TerminAnzeigeOhneKundennummer"
         Me.chkTerminanzeigeKdNr.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.chkTerminanzeigeKdNr.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Global
+        Me.chkTerminanzeigeKdNr.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label8
         '
@@ -288,7 +288,7 @@ Partial Class tpVorgabe
         Me.chkTerminerinnerung.VorgabeInfoText = "Bewirkt ob beim anmelden die Terminerinnerung nur für den ausgewählten Mitarbeiter angezeigt wird oder für alle Benutzer."
         Me.chkTerminerinnerung.VorgabeKey = "TerminErinnerungFürAlle"
         Me.chkTerminerinnerung.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.chkTerminerinnerung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Global
+        Me.chkTerminerinnerung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label7
         '
@@ -312,7 +312,7 @@ Partial Class tpVorgabe
         Me.txtAnfangszeitGanztägig.VorgabeInfoText = "Der Anfangszeitpunkt der verwendet werden soll wenn ""Ganztägig"" beim anlegen ausgewählt wurde."
         Me.txtAnfangszeitGanztägig.VorgabeKey = "AnfangGanzerTag"
         Me.txtAnfangszeitGanztägig.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.txtAnfangszeitGanztägig.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Global
+        Me.txtAnfangszeitGanztägig.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label5
         '
@@ -340,7 +340,7 @@ Partial Class tpVorgabe
         Me.txtGanztägigTermin.EvrovanDataBoundProzentBox = False
         Me.txtGanztägigTermin.EvrovanFormatEnabled = True
         Me.txtGanztägigTermin.EvrovanFormatString = "#,#0.0"
-        Me.txtGanztägigTermin.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimal
+        Me.txtGanztägigTermin.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtGanztägigTermin.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGanztägigTermin.EvrovanOnFocusTextSelected = False
         Me.txtGanztägigTermin.EvrovanProzentAusgabeAktivieren = False
@@ -352,7 +352,7 @@ Partial Class tpVorgabe
         Me.txtGanztägigTermin.VorgabeInfoText = "Die Dauer die verwendet werden soll wenn ""Ganztägig"" beim anlegen ausgewählt wurde."
         Me.txtGanztägigTermin.VorgabeKey = "StundenGanzerTag"
         Me.txtGanztägigTermin.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.txtGanztägigTermin.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Global
+        Me.txtGanztägigTermin.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label4
         '
@@ -380,7 +380,7 @@ Partial Class tpVorgabe
         Me.txtVorgabeTermindauer.EvrovanDataBoundProzentBox = False
         Me.txtVorgabeTermindauer.EvrovanFormatEnabled = True
         Me.txtVorgabeTermindauer.EvrovanFormatString = "#,#0.0"
-        Me.txtVorgabeTermindauer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Dezimal
+        Me.txtVorgabeTermindauer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVorgabeTermindauer.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVorgabeTermindauer.EvrovanOnFocusTextSelected = False
         Me.txtVorgabeTermindauer.EvrovanProzentAusgabeAktivieren = False
@@ -392,7 +392,7 @@ Partial Class tpVorgabe
         Me.txtVorgabeTermindauer.VorgabeInfoText = "Die vorgegebene Termindauer beim anlgegen eines Termins."
         Me.txtVorgabeTermindauer.VorgabeKey = "Termindauer"
         Me.txtVorgabeTermindauer.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.txtVorgabeTermindauer.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Global
+        Me.txtVorgabeTermindauer.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'cmbStartTerminart
         '
@@ -402,12 +402,12 @@ Partial Class tpVorgabe
         Me.cmbStartTerminart.Name = "cmbStartTerminart"
         Me.cmbStartTerminart.Size = New System.Drawing.Size(185, 21)
         Me.cmbStartTerminart.TabIndex = 7
-        Me.cmbStartTerminart.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.SelectedValue
+        Me.cmbStartTerminart.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbStartTerminart.VorgabeDefaultValue = "5"
         Me.cmbStartTerminart.VorgabeInfoText = "Der eingestellte Terminartfilter in der Tages- und Wochenansicht beim öffnen des Terminplaners."
         Me.cmbStartTerminart.VorgabeKey = "Terminart_Start"
         Me.cmbStartTerminart.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.cmbStartTerminart.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Global
+        Me.cmbStartTerminart.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'cmbStandardTerminart
         '
@@ -417,12 +417,12 @@ Partial Class tpVorgabe
         Me.cmbStandardTerminart.Name = "cmbStandardTerminart"
         Me.cmbStandardTerminart.Size = New System.Drawing.Size(185, 21)
         Me.cmbStandardTerminart.TabIndex = 6
-        Me.cmbStandardTerminart.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.SelectedValue
+        Me.cmbStandardTerminart.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbStandardTerminart.VorgabeDefaultValue = "1"
         Me.cmbStandardTerminart.VorgabeInfoText = "Terminart die vorgeschlagen werden soll beim Anlegen eines neuen Termins."
         Me.cmbStandardTerminart.VorgabeKey = "Terminart"
         Me.cmbStandardTerminart.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Allgemein
-        Me.cmbStandardTerminart.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Global
+        Me.cmbStandardTerminart.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label2
         '
@@ -484,7 +484,7 @@ Partial Class tpVorgabe
         Me.chkFensterSchließenRegie.VorgabeInfoText = "Gibt an ob beim Aufruf des Regieauftrags im Termin bearbeiten Fenster dieses geschlossen wird."
         Me.chkFensterSchließenRegie.VorgabeKey = "CloseTerminfensterBeiRegieAufruf"
         Me.chkFensterSchließenRegie.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Terminplaner
-        Me.chkFensterSchließenRegie.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Lokal
+        Me.chkFensterSchließenRegie.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'cmbErinnerung
         '
@@ -494,12 +494,12 @@ Partial Class tpVorgabe
         Me.cmbErinnerung.Name = "cmbErinnerung"
         Me.cmbErinnerung.Size = New System.Drawing.Size(185, 21)
         Me.cmbErinnerung.TabIndex = 55
-        Me.cmbErinnerung.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.SelectedValue
+        Me.cmbErinnerung.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbErinnerung.VorgabeDefaultValue = "0"
         Me.cmbErinnerung.VorgabeInfoText = "Der Wert der eingetragen sein soll beim öffnen des TerminAnlegen-Dialogs."
         Me.cmbErinnerung.VorgabeKey = "ErinnerungVorgabe"
         Me.cmbErinnerung.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Terminplaner
-        Me.cmbErinnerung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Lokal
+        Me.cmbErinnerung.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label15
         '
@@ -519,12 +519,12 @@ Partial Class tpVorgabe
         Me.cmbStandardansicht.Name = "cmbStandardansicht"
         Me.cmbStandardansicht.Size = New System.Drawing.Size(185, 21)
         Me.cmbStandardansicht.TabIndex = 53
-        Me.cmbStandardansicht.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.cmbStandardansicht.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.cmbStandardansicht.VorgabeDefaultValue = "Tagesansicht"
         Me.cmbStandardansicht.VorgabeInfoText = "Bestimmt in welcher Ansicht der Terminplaner gestartet werden soll."
         Me.cmbStandardansicht.VorgabeKey = "Standardansicht"
         Me.cmbStandardansicht.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Terminplaner
-        Me.cmbStandardansicht.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Lokal
+        Me.cmbStandardansicht.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label9
         '
@@ -556,7 +556,7 @@ Partial Class tpVorgabe
         Me.chkOutlook.VorgabeInfoText = "Bestimmt ob beim anlegen eines Termins dieser nach Outlook exportiert wird. Kann auch vom Terminanlegendialog geändert werden."
         Me.chkOutlook.VorgabeKey = "TerminNachOutlook"
         Me.chkOutlook.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Terminplaner
-        Me.chkOutlook.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Lokal
+        Me.chkOutlook.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'cmbTypen
         '
@@ -566,12 +566,12 @@ Partial Class tpVorgabe
         Me.cmbTypen.Name = "cmbTypen"
         Me.cmbTypen.Size = New System.Drawing.Size(185, 21)
         Me.cmbTypen.TabIndex = 27
-        Me.cmbTypen.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.SelectedValue
+        Me.cmbTypen.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbTypen.VorgabeDefaultValue = "1"
         Me.cmbTypen.VorgabeInfoText = "Bestimmt mit welchem Typfilter der Terminplaner gestartet werden soll."
         Me.cmbTypen.VorgabeKey = "TerminTyp_Start"
         Me.cmbTypen.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Terminplaner
-        Me.cmbTypen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Lokal
+        Me.cmbTypen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label11
         '

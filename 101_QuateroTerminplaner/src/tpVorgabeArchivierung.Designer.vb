@@ -82,7 +82,7 @@ Partial Class tpVorgabeArchivierung
         Me.txtGanztägigTermin.VorgabeInfoText = ""
         Me.txtGanztägigTermin.VorgabeKey = "ELO_ProjektOrdnerPNrIndex"
         Me.txtGanztägigTermin.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Standard
-        Me.txtGanztägigTermin.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobaleEinstellung
+        Me.txtGanztägigTermin.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label3
         '
@@ -103,7 +103,7 @@ Partial Class tpVorgabeArchivierung
         Me.txtSuchmaskename.VorgabeInfoText = ""
         Me.txtSuchmaskename.VorgabeKey = "ELO_ProjektOrdnerSuchMaske"
         Me.txtSuchmaskename.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Standard
-        Me.txtSuchmaskename.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobaleEinstellung
+        Me.txtSuchmaskename.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label18
         '
@@ -126,7 +126,7 @@ Partial Class tpVorgabeArchivierung
         Me.chkTerminELOBtnAktiv.VorgabeInfoText = ""
         Me.chkTerminELOBtnAktiv.VorgabeKey = "ELO_TerminplanerProjektAnzAktiv"
         Me.chkTerminELOBtnAktiv.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Standard
-        Me.chkTerminELOBtnAktiv.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobaleEinstellung
+        Me.chkTerminELOBtnAktiv.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'GroupBox2
         '
@@ -163,7 +163,7 @@ Partial Class tpVorgabeArchivierung
         Me.chkFensterSchließen.VorgabeInfoText = ""
         Me.chkFensterSchließen.VorgabeKey = "ELO_TerminfensterSchließenNachAufruf"
         Me.chkFensterSchließen.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.FormStatus
-        Me.chkFensterSchließen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.UserBenutzer
+        Me.chkFensterSchließen.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'tpVorgabeArchivierung
         '

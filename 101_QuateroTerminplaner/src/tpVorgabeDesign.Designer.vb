@@ -103,7 +103,7 @@ Partial Class tpVorgabeDesign
         Me.txtHeuteFarbe.VorgabeInfoText = Nothing
         Me.txtHeuteFarbe.VorgabeKey = "KalenderHeuteFarbe"
         Me.txtHeuteFarbe.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.LokaleEinstellungen
-        Me.txtHeuteFarbe.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LokaleEinstellungen
+        Me.txtHeuteFarbe.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label5
         '
@@ -134,7 +134,7 @@ Partial Class tpVorgabeDesign
         Me.txtHeuteFarbeAuswahl.VorgabeInfoText = ""
         Me.txtHeuteFarbeAuswahl.VorgabeKey = Nothing
         Me.txtHeuteFarbeAuswahl.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.None
-        Me.txtHeuteFarbeAuswahl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.None
+        Me.txtHeuteFarbeAuswahl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'txtFeiertagFarbe
         '
@@ -149,7 +149,7 @@ Partial Class tpVorgabeDesign
         Me.txtFeiertagFarbe.VorgabeInfoText = Nothing
         Me.txtFeiertagFarbe.VorgabeKey = "KalenderFeiertagFarbe"
         Me.txtFeiertagFarbe.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.LokaleEinstellungen
-        Me.txtFeiertagFarbe.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LokaleEinstellungen
+        Me.txtFeiertagFarbe.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label4
         '
@@ -180,7 +180,7 @@ Partial Class tpVorgabeDesign
         Me.txtFeiertagFarbeAuswahl.VorgabeInfoText = ""
         Me.txtFeiertagFarbeAuswahl.VorgabeKey = Nothing
         Me.txtFeiertagFarbeAuswahl.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.None
-        Me.txtFeiertagFarbeAuswahl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.None
+        Me.txtFeiertagFarbeAuswahl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'txtRahmenfarbe
         '
@@ -195,7 +195,7 @@ Partial Class tpVorgabeDesign
         Me.txtRahmenfarbe.VorgabeInfoText = Nothing
         Me.txtRahmenfarbe.VorgabeKey = "TerminRahmenFarbe"
         Me.txtRahmenfarbe.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.LokaleEinstellungen
-        Me.txtRahmenfarbe.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LokaleEinstellungen
+        Me.txtRahmenfarbe.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'btnRahmenfarbe
         '
@@ -219,7 +219,7 @@ Partial Class tpVorgabeDesign
         Me.txtRahmenfarbeAuswahl.VorgabeInfoText = "Hintergrundfarbe des Navigationskalenders sowie des Überschriftlabels."
         Me.txtRahmenfarbeAuswahl.VorgabeKey = Nothing
         Me.txtRahmenfarbeAuswahl.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.None
-        Me.txtRahmenfarbeAuswahl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.None
+        Me.txtRahmenfarbeAuswahl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'chkSpezRahmenfarbe
         '
@@ -233,7 +233,7 @@ Partial Class tpVorgabeDesign
         Me.chkSpezRahmenfarbe.VorgabeInfoText = Nothing
         Me.chkSpezRahmenfarbe.VorgabeKey = "RahmenFarbeAktiv"
         Me.chkSpezRahmenfarbe.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.LokaleEinstellungen
-        Me.chkSpezRahmenfarbe.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LokaleEinstellungen
+        Me.chkSpezRahmenfarbe.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label3
         '
@@ -265,7 +265,7 @@ Partial Class tpVorgabeDesign
         Me.txtKalenderSchriftStyle.VorgabeInfoText = Nothing
         Me.txtKalenderSchriftStyle.VorgabeKey = "TerminkalenderSchriftStyle"
         Me.txtKalenderSchriftStyle.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.LokaleEinstellungen
-        Me.txtKalenderSchriftStyle.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LokaleEinstellungen
+        Me.txtKalenderSchriftStyle.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'txtKalenderSchriftName
         '
@@ -279,7 +279,7 @@ Partial Class tpVorgabeDesign
         Me.txtKalenderSchriftName.VorgabeInfoText = Nothing
         Me.txtKalenderSchriftName.VorgabeKey = "TerminkalenderSchriftName"
         Me.txtKalenderSchriftName.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.LokaleEinstellungen
-        Me.txtKalenderSchriftName.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LokaleEinstellungen
+        Me.txtKalenderSchriftName.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'txtKalenderSchriftSize
         '
@@ -293,7 +293,7 @@ Partial Class tpVorgabeDesign
         Me.txtKalenderSchriftSize.VorgabeInfoText = Nothing
         Me.txtKalenderSchriftSize.VorgabeKey = "TerminkalenderSchriftSize"
         Me.txtKalenderSchriftSize.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.LokaleEinstellungen
-        Me.txtKalenderSchriftSize.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LokaleEinstellungen
+        Me.txtKalenderSchriftSize.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label2
         '
@@ -325,7 +325,7 @@ Partial Class tpVorgabeDesign
         Me.txtKalenderSchrift.VorgabeInfoText = "Größe und Art der Schrift mit der die Termine angezeigt werden."
         Me.txtKalenderSchrift.VorgabeKey = Nothing
         Me.txtKalenderSchrift.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.None
-        Me.txtKalenderSchrift.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.None
+        Me.txtKalenderSchrift.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label1
         '
@@ -356,7 +356,7 @@ Partial Class tpVorgabeDesign
         Me.txtKalenderfarbeAuswahl.VorgabeInfoText = "Hintergrundfarbe des Navigationskalenders sowie des Überschriftlabels."
         Me.txtKalenderfarbeAuswahl.VorgabeKey = Nothing
         Me.txtKalenderfarbeAuswahl.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.None
-        Me.txtKalenderfarbeAuswahl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.None
+        Me.txtKalenderfarbeAuswahl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'txtKalenderFarbe
         '
@@ -370,7 +370,7 @@ Partial Class tpVorgabeDesign
         Me.txtKalenderFarbe.VorgabeInfoText = Nothing
         Me.txtKalenderFarbe.VorgabeKey = "TerminkalenderFarbe"
         Me.txtKalenderFarbe.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.LokaleEinstellungen
-        Me.txtKalenderFarbe.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LokaleEinstellungen
+        Me.txtKalenderFarbe.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'txtJetztFarbe
         '
@@ -385,7 +385,7 @@ Partial Class tpVorgabeDesign
         Me.txtJetztFarbe.VorgabeInfoText = Nothing
         Me.txtJetztFarbe.VorgabeKey = "KalenderJetztZeitLine"
         Me.txtJetztFarbe.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.LokaleEinstellungen
-        Me.txtJetztFarbe.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LokaleEinstellungen
+        Me.txtJetztFarbe.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label6
         '
@@ -416,7 +416,7 @@ Partial Class tpVorgabeDesign
         Me.txtJetztFarbeAuswahl.VorgabeInfoText = ""
         Me.txtJetztFarbeAuswahl.VorgabeKey = Nothing
         Me.txtJetztFarbeAuswahl.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.None
-        Me.txtJetztFarbeAuswahl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.None
+        Me.txtJetztFarbeAuswahl.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'tpVorgabeDesign
         '

@@ -77,9 +77,9 @@ Public Class tpVorgabeDoppelte
         ' With an empty list nothing is asked and nothing is deleted.
         If grdAuswahl.RowCount <= 0 Then Exit Sub
 
-        AuswahlCount = grdAuswahl.GetAuswahlCount
+        AuswahlCount = UtilControls.GetAuswahlCount(grdAuswahl)
 
-        If evrovanMsgBox.Show("Sie beabsichtigen " & AuswahlCount & " Termine zu löschen!", evrovanMsgBoxStyle.Ja_Nein, "Löschen", "Abbrechen") <> evrovanMsgBoxResult.Ja Then Exit Sub
+        If evrovanMsgBox.Show("Sie beabsichtigen " & AuswahlCount & " Termine zu löschen!", evrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Abbrechen") <> evrovanMsgBoxResult.EvrovanYes Then Exit Sub
 
         grdAuswahl.EndEdit()
         ' EndEdit commits the open cell edit so SaveChanges stores the current selection before
@@ -114,11 +114,11 @@ Public Class tpVorgabeDoppelte
 
 
     Protected Sub popUp_AlleAuswählen_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        grdAuswahl.SetDatenAuswahl(True)
+        UtilControls.SetDatenAuswahl(grdAuswahl, True)
     End Sub
 
     Protected Sub popUp_AlleAbwählen_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        grdAuswahl.SetDatenAuswahl(False)
+        UtilControls.SetDatenAuswahl(grdAuswahl, False)
     End Sub
 
 End Class

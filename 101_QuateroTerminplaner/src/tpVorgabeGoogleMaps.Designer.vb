@@ -146,7 +146,7 @@ Partial Class tpVorgabeGoogleMaps
         Me.txtNavigationTermine.EvrovanDataBoundProzentBox = False
         Me.txtNavigationTermine.EvrovanFormatEnabled = False
         Me.txtNavigationTermine.EvrovanFormatString = "#,##0.00"
-        Me.txtNavigationTermine.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal_2
+        Me.txtNavigationTermine.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtNavigationTermine.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtNavigationTermine.EvrovanOnFocusTextSelected = False
         Me.txtNavigationTermine.EvrovanProzentAusgabeAktivieren = False
@@ -159,7 +159,7 @@ Partial Class tpVorgabeGoogleMaps
         Me.txtNavigationTermine.VorgabeInfoText = Nothing
         Me.txtNavigationTermine.VorgabeKey = "tpGoogleMapsTermineNavigationText"
         Me.txtNavigationTermine.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Mitarbeiter_Daten
-        Me.txtNavigationTermine.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Local
+        Me.txtNavigationTermine.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'btnStandardTermine
         '
@@ -227,7 +227,7 @@ Partial Class tpVorgabeGoogleMaps
         Me.txtTooltipTermine.EvrovanDataBoundProzentBox = False
         Me.txtTooltipTermine.EvrovanFormatEnabled = False
         Me.txtTooltipTermine.EvrovanFormatString = "#,##0.00"
-        Me.txtTooltipTermine.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal_2
+        Me.txtTooltipTermine.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtTooltipTermine.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtTooltipTermine.EvrovanOnFocusTextSelected = False
         Me.txtTooltipTermine.EvrovanProzentAusgabeAktivieren = False
@@ -306,7 +306,7 @@ Partial Class tpVorgabeGoogleMaps
         Me.txtNavigationParkplatz.EvrovanDataBoundProzentBox = False
         Me.txtNavigationParkplatz.EvrovanFormatEnabled = False
         Me.txtNavigationParkplatz.EvrovanFormatString = "#,##0.00"
-        Me.txtNavigationParkplatz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal_2
+        Me.txtNavigationParkplatz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtNavigationParkplatz.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtNavigationParkplatz.EvrovanOnFocusTextSelected = False
         Me.txtNavigationParkplatz.EvrovanProzentAusgabeAktivieren = False
@@ -319,7 +319,7 @@ Partial Class tpVorgabeGoogleMaps
         Me.txtNavigationParkplatz.VorgabeInfoText = Nothing
         Me.txtNavigationParkplatz.VorgabeKey = "tpGoogleMapsParkplatzNavigationText"
         Me.txtNavigationParkplatz.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Mitarbeiter_Daten
-        Me.txtNavigationParkplatz.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Local
+        Me.txtNavigationParkplatz.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'btnStandardParkplatz
         '
@@ -387,7 +387,7 @@ Partial Class tpVorgabeGoogleMaps
         Me.txtTooltipParkplatz.EvrovanDataBoundProzentBox = False
         Me.txtTooltipParkplatz.EvrovanFormatEnabled = False
         Me.txtTooltipParkplatz.EvrovanFormatString = "#,##0.00"
-        Me.txtTooltipParkplatz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal_2
+        Me.txtTooltipParkplatz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtTooltipParkplatz.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtTooltipParkplatz.EvrovanOnFocusTextSelected = False
         Me.txtTooltipParkplatz.EvrovanProzentAusgabeAktivieren = False
@@ -466,7 +466,7 @@ Partial Class tpVorgabeGoogleMaps
         Me.txtNavigationFälligkeiten.EvrovanDataBoundProzentBox = False
         Me.txtNavigationFälligkeiten.EvrovanFormatEnabled = False
         Me.txtNavigationFälligkeiten.EvrovanFormatString = "#,##0.00"
-        Me.txtNavigationFälligkeiten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal_2
+        Me.txtNavigationFälligkeiten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtNavigationFälligkeiten.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtNavigationFälligkeiten.EvrovanOnFocusTextSelected = False
         Me.txtNavigationFälligkeiten.EvrovanProzentAusgabeAktivieren = False
@@ -479,7 +479,7 @@ Partial Class tpVorgabeGoogleMaps
         Me.txtNavigationFälligkeiten.VorgabeInfoText = Nothing
         Me.txtNavigationFälligkeiten.VorgabeKey = "tpGoogleMapsFälligkeitenNavigationText"
         Me.txtNavigationFälligkeiten.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Mitarbeiter_Daten
-        Me.txtNavigationFälligkeiten.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Local
+        Me.txtNavigationFälligkeiten.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'btnStandardFälligkeiten
         '
@@ -547,7 +547,7 @@ Partial Class tpVorgabeGoogleMaps
         Me.txtTooltipFälligkeiten.EvrovanDataBoundProzentBox = False
         Me.txtTooltipFälligkeiten.EvrovanFormatEnabled = False
         Me.txtTooltipFälligkeiten.EvrovanFormatString = "#,##0.00"
-        Me.txtTooltipFälligkeiten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal_2
+        Me.txtTooltipFälligkeiten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtTooltipFälligkeiten.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtTooltipFälligkeiten.EvrovanOnFocusTextSelected = False
         Me.txtTooltipFälligkeiten.EvrovanProzentAusgabeAktivieren = False

@@ -89,7 +89,7 @@ Partial Class tpVorgabeGoogleText
         Me.txtOrt.EvrovanDataBoundProzentBox = False
         Me.txtOrt.EvrovanFormatEnabled = False
         Me.txtOrt.EvrovanFormatString = "#,##0.00"
-        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Number
+        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtOrt.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtOrt.EvrovanOnFocusTextSelected = False
         Me.txtOrt.EvrovanProzentAusgabeAktivieren = False
@@ -101,7 +101,7 @@ Partial Class tpVorgabeGoogleText
         Me.txtOrt.VorgabeInfoText = Nothing
         Me.txtOrt.VorgabeKey = "tpGoogleText_Ort"
         Me.txtOrt.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.txtOrt.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.str
+        Me.txtOrt.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'btnStandard
         '
@@ -169,7 +169,7 @@ Partial Class tpVorgabeGoogleText
         Me.txtGoogleText.EvrovanDataBoundProzentBox = False
         Me.txtGoogleText.EvrovanFormatEnabled = False
         Me.txtGoogleText.EvrovanFormatString = "#,##0.00"
-        Me.txtGoogleText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Number
+        Me.txtGoogleText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtGoogleText.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtGoogleText.EvrovanOnFocusTextSelected = False
         Me.txtGoogleText.EvrovanProzentAusgabeAktivieren = False
@@ -192,7 +192,7 @@ Partial Class tpVorgabeGoogleText
         Me.chkAktiv.VorgabeInfoText = "Bei Aktivierung wird die Terminbeschreibung nach Platzhaltern übertragen."
         Me.chkAktiv.VorgabeKey = "tpGoogleText_Aktiv"
         Me.chkAktiv.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Benutzer
-        Me.chkAktiv.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.str
+        Me.chkAktiv.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'tpVorgabeGoogleText
         '

@@ -83,8 +83,8 @@ Public Class tpVorgabeGruppen
 
 #Region "Gruppe löschen"
     Private Sub btnGrpLoeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGrpLoeschen.Click
-        Dim nRet As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Ausgewählte Gruppe", EvrovanMsgBoxStyle.YesNo Or EvrovanMsgBoxStyle.DefaultButton2, "Löschen", "Nicht Löschen", "TerminVorgaben", "GruppeLöschen")
-        If nRet = EvrovanMsgBoxResult.Yes Then
+        Dim nRet As EvrovanMsgBoxResult = EvrovanMsgBox.Show("Ausgewählte Gruppe", EvrovanMsgBoxStyle.ButtonYesNo Or EvrovanMsgBoxStyle.DefaultButtonNo, "Löschen", "Nicht Löschen", "TerminVorgaben", "GruppeLöschen")
+        If nRet = EvrovanMsgBoxResult.EvrovanYes Then
             Dim grp As New tpObjekt
             ' With no group selected, id 0 is used.
             grp.RessourceId = UtilString.NZ(cmbGruppe.SelectedValue, 0)
@@ -169,7 +169,7 @@ Public Class tpVorgabeGruppen
     Private Sub GruppeSpeichern()
         'Neue Zuordnung speichern
         If Aenderung = True Then
-            Dim col As New List(Of tpObjekt)
+            Dim col As New List(Of Allgemein.tpObjekt)
             ' Every row in the assigned grid is sent, including those loaded from the database, so
             ' the full member list goes to the group.
             For Each row As DataGridViewRow In grdZug.Rows

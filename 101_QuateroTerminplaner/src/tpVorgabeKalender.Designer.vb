@@ -90,12 +90,12 @@ Partial Class tpVorgabeKalender
         Me.cmbSkalaGenauigkeit.Name = "cmbSkalaGenauigkeit"
         Me.cmbSkalaGenauigkeit.Size = New System.Drawing.Size(60, 21)
         Me.cmbSkalaGenauigkeit.TabIndex = 50
-        Me.cmbSkalaGenauigkeit.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.cmbSkalaGenauigkeit.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.cmbSkalaGenauigkeit.VorgabeDefaultValue = "30"
         Me.cmbSkalaGenauigkeit.VorgabeInfoText = "DragDrop Schritte in der Tagesansicht. "
         Me.cmbSkalaGenauigkeit.VorgabeKey = "TerminSkalaGenauigkeit"
         Me.cmbSkalaGenauigkeit.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Berechtigungen
-        Me.cmbSkalaGenauigkeit.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.User
+        Me.cmbSkalaGenauigkeit.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'cmbWochentage
         '
@@ -105,12 +105,12 @@ Partial Class tpVorgabeKalender
         Me.cmbWochentage.Name = "cmbWochentage"
         Me.cmbWochentage.Size = New System.Drawing.Size(138, 21)
         Me.cmbWochentage.TabIndex = 59
-        Me.cmbWochentage.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.DataValue
+        Me.cmbWochentage.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInSelectedValue
         Me.cmbWochentage.VorgabeDefaultValue = "6"
         Me.cmbWochentage.VorgabeInfoText = "Einstellung ob 5, 6 oder 7 Tage Woche im Terminplaner angezeigt werden soll."
         Me.cmbWochentage.VorgabeKey = "TerminWochentage"
         Me.cmbWochentage.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Berechtigungen
-        Me.cmbWochentage.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.User
+        Me.cmbWochentage.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label8
         '
@@ -147,12 +147,12 @@ Partial Class tpVorgabeKalender
         Me.cmbSkalaWochenGenauigkeit.Name = "cmbSkalaWochenGenauigkeit"
         Me.cmbSkalaWochenGenauigkeit.Size = New System.Drawing.Size(60, 21)
         Me.cmbSkalaWochenGenauigkeit.TabIndex = 53
-        Me.cmbSkalaWochenGenauigkeit.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.cmbSkalaWochenGenauigkeit.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.cmbSkalaWochenGenauigkeit.VorgabeDefaultValue = "60"
         Me.cmbSkalaWochenGenauigkeit.VorgabeInfoText = "DragDrop Schritte in der Wochenansicht "
         Me.cmbSkalaWochenGenauigkeit.VorgabeKey = "TerminSkalaWochenGenauigkeit"
         Me.cmbSkalaWochenGenauigkeit.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Berechtigungen
-        Me.cmbSkalaWochenGenauigkeit.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.User
+        Me.cmbSkalaWochenGenauigkeit.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'GroupBox4
         '
@@ -205,7 +205,7 @@ Partial Class tpVorgabeKalender
             "symbol angezeigt werden."
         Me.VorgabeCheckBox4.VorgabeKey = "TpOutlookVerknpfAnzeigen"
         Me.VorgabeCheckBox4.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Grundeinstellungen
-        Me.VorgabeCheckBox4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.User
+        Me.VorgabeCheckBox4.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label21
         '
@@ -228,7 +228,7 @@ Partial Class tpVorgabeKalender
         Me.chkZeilenumbruch.VorgabeInfoText = "Bei Auswahl werden Zeilenumbrüche innerhalb der Bemerkung auch angezeigt."
         Me.chkZeilenumbruch.VorgabeKey = "TerminBeschreibungMitZeilenUmbruch"
         Me.chkZeilenumbruch.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Berechtigungen
-        Me.chkZeilenumbruch.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.User
+        Me.chkZeilenumbruch.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label19
         '
@@ -252,7 +252,7 @@ Partial Class tpVorgabeKalender
             "gt werden sollen."
         Me.VorgabeCheckBox2.VorgabeKey = "TpMonteureFarbigAnzeigen"
         Me.VorgabeCheckBox2.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Grundeinstellungen
-        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.User
+        Me.VorgabeCheckBox2.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label13
         '
@@ -272,12 +272,12 @@ Partial Class tpVorgabeKalender
         Me.cmbSkalaBis.Name = "cmbSkalaBis"
         Me.cmbSkalaBis.Size = New System.Drawing.Size(60, 21)
         Me.cmbSkalaBis.TabIndex = 52
-        Me.cmbSkalaBis.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.cmbSkalaBis.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.cmbSkalaBis.VorgabeDefaultValue = "22"
         Me.cmbSkalaBis.VorgabeInfoText = "Ende der Terminplaner Skala."
         Me.cmbSkalaBis.VorgabeKey = "TerminScalaBis"
         Me.cmbSkalaBis.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Berechtigungen
-        Me.cmbSkalaBis.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.User
+        Me.cmbSkalaBis.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'cmbSkalaVon
         '
@@ -288,12 +288,12 @@ Partial Class tpVorgabeKalender
         Me.cmbSkalaVon.Name = "cmbSkalaVon"
         Me.cmbSkalaVon.Size = New System.Drawing.Size(60, 21)
         Me.cmbSkalaVon.TabIndex = 51
-        Me.cmbSkalaVon.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.cmbSkalaVon.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.cmbSkalaVon.VorgabeDefaultValue = "6"
         Me.cmbSkalaVon.VorgabeInfoText = "Beginn der Terminplanerskala."
         Me.cmbSkalaVon.VorgabeKey = "TerminScalaVon"
         Me.cmbSkalaVon.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Berechtigungen
-        Me.cmbSkalaVon.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.User
+        Me.cmbSkalaVon.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'Label11
         '
@@ -357,7 +357,7 @@ Partial Class tpVorgabeKalender
         Me.VorgabeCheckBox3.VorgabeInfoText = "Soll beim drücken des ""Heute"" Knopfes die aktuelle Ansicht beibehalten werden."
         Me.VorgabeCheckBox3.VorgabeKey = "TpHeuteInAktuellerAnsicht"
         Me.VorgabeCheckBox3.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Grundeinstellungen
-        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Application
+        Me.VorgabeCheckBox3.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label17
         '
@@ -381,7 +381,7 @@ Partial Class tpVorgabeKalender
             "en."
         Me.chkDragDrop.VorgabeKey = "TerminDragDrop"
         Me.chkDragDrop.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Grundeinstellungen
-        Me.chkDragDrop.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Application
+        Me.chkDragDrop.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label18
         '
@@ -405,7 +405,7 @@ Partial Class tpVorgabeKalender
             "ails zum Terminangezeigt."
         Me.chkTerminInfo.VorgabeKey = "TermininfoAnzeigen"
         Me.chkTerminInfo.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Grundeinstellungen
-        Me.chkTerminInfo.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Application
+        Me.chkTerminInfo.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'cmbKalenderAktInterval
         '
@@ -417,12 +417,12 @@ Partial Class tpVorgabeKalender
         Me.cmbKalenderAktInterval.Size = New System.Drawing.Size(60, 21)
         Me.cmbKalenderAktInterval.TabIndex = 73
         Me.cmbKalenderAktInterval.Tag = "KalenderAktInterv"
-        Me.cmbKalenderAktInterval.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.cmbKalenderAktInterval.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.cmbKalenderAktInterval.VorgabeDefaultValue = "10"
         Me.cmbKalenderAktInterval.VorgabeInfoText = "Zeitinterval der Kalenderaktualisierung."
         Me.cmbKalenderAktInterval.VorgabeKey = "RefreshTimerInterval"
         Me.cmbKalenderAktInterval.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Grundeinstellungen
-        Me.cmbKalenderAktInterval.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Application
+        Me.cmbKalenderAktInterval.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label16
         '
@@ -464,7 +464,7 @@ Partial Class tpVorgabeKalender
         Me.chkKalenderAkt.VorgabeInfoText = "Der Kalender wird in dem angegebenen Zeitinterval aktualisiert."
         Me.chkKalenderAkt.VorgabeKey = "RefreshTimerAktiv"
         Me.chkKalenderAkt.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Grundeinstellungen
-        Me.chkKalenderAkt.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Application
+        Me.chkKalenderAkt.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label2
         '
@@ -492,13 +492,13 @@ Partial Class tpVorgabeKalender
         Me.cmbMonatsansichtAnzahlTermine.Name = "cmbMonatsansichtAnzahlTermine"
         Me.cmbMonatsansichtAnzahlTermine.Size = New System.Drawing.Size(60, 21)
         Me.cmbMonatsansichtAnzahlTermine.TabIndex = 66
-        Me.cmbMonatsansichtAnzahlTermine.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.cmbMonatsansichtAnzahlTermine.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.cmbMonatsansichtAnzahlTermine.VorgabeDefaultValue = "2"
         Me.cmbMonatsansichtAnzahlTermine.VorgabeInfoText = "Anzahl der Termine die in der Monatsansicht auf einen Blick für einen Monteur zu " & _
             "sehen sind, wenn mehrere Termine an einem Tag stattfinden."
         Me.cmbMonatsansichtAnzahlTermine.VorgabeKey = "Monatasansicht_TermineProZeile"
         Me.cmbMonatsansichtAnzahlTermine.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Grundeinstellungen
-        Me.cmbMonatsansichtAnzahlTermine.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Application
+        Me.cmbMonatsansichtAnzahlTermine.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label1
         '
@@ -522,7 +522,7 @@ Partial Class tpVorgabeKalender
             "nderwoche angezeigt wird."
         Me.VorgabeCheckBox1.VorgabeKey = "TerminKWAnsicht"
         Me.VorgabeCheckBox1.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Grundeinstellungen
-        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Application
+        Me.VorgabeCheckBox1.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label9
         '
@@ -549,13 +549,13 @@ Partial Class tpVorgabeKalender
         Me.cmbStundenProSpalte.Name = "cmbStundenProSpalte"
         Me.cmbStundenProSpalte.Size = New System.Drawing.Size(60, 21)
         Me.cmbStundenProSpalte.TabIndex = 61
-        Me.cmbStundenProSpalte.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.Text
+        Me.cmbStundenProSpalte.VorgabeComboBoxValue = Quatero.Basis.Vorgaben.VorgabeComboBoxValue.VorgabeInText
         Me.cmbStundenProSpalte.VorgabeDefaultValue = "4"
         Me.cmbStundenProSpalte.VorgabeInfoText = "Wie viele Stunden pro Spalte in der Wochenansicht angezeigt werden. Abhängig von S" & _
             "kalaVon und SkalaBis."
         Me.cmbStundenProSpalte.VorgabeKey = "TerminStundenProSpalte"
         Me.cmbStundenProSpalte.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Grundeinstellungen
-        Me.cmbStundenProSpalte.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Application
+        Me.cmbStundenProSpalte.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'Label14
         '
@@ -576,7 +576,7 @@ Partial Class tpVorgabeKalender
         Me.txtAnzahlMonteure.VorgabeInfoText = "Anzahl der Monteure die auf einen Blick in den Terminansichten zu sehen sind."
         Me.txtAnzahlMonteure.VorgabeKey = "TerminAnzahlObjekte"
         Me.txtAnzahlMonteure.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.Grundeinstellungen
-        Me.txtAnzahlMonteure.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.Application
+        Me.txtAnzahlMonteure.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.LocalValue
         '
         'tpVorgabeKalender
         '

@@ -63,7 +63,7 @@ Partial Class tpVorgabeOutlookText
         Me.btnPlatzhalterBetreff.Location = New System.Drawing.Point(412, 17)
         Me.btnPlatzhalterBetreff.Name = "btnPlatzhalterBetreff"
         Me.btnPlatzhalterBetreff.Size = New System.Drawing.Size(96, 23)
-        Me.btnPlatzhalterBetreff.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnPlatzhalterBetreff.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterBetreff.EvrovanClickOnEnter = False
         Me.btnPlatzhalterBetreff.EvrovanImageKey = Nothing
         Me.btnPlatzhalterBetreff.TabIndex = 27
@@ -76,7 +76,7 @@ Partial Class tpVorgabeOutlookText
         Me.btnPlatzhalterOrt.Location = New System.Drawing.Point(412, 43)
         Me.btnPlatzhalterOrt.Name = "btnPlatzhalterOrt"
         Me.btnPlatzhalterOrt.Size = New System.Drawing.Size(96, 23)
-        Me.btnPlatzhalterOrt.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnPlatzhalterOrt.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterOrt.EvrovanClickOnEnter = False
         Me.btnPlatzhalterOrt.EvrovanImageKey = Nothing
         Me.btnPlatzhalterOrt.TabIndex = 26
@@ -104,7 +104,7 @@ Partial Class tpVorgabeOutlookText
         Me.txtBetreff.EvrovanDataBoundProzentBox = False
         Me.txtBetreff.EvrovanFormatEnabled = False
         Me.txtBetreff.EvrovanFormatString = "#,##0.00"
-        Me.txtBetreff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Any
+        Me.txtBetreff.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtBetreff.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetreff.EvrovanProzentAusgabeAktivieren = False
         Me.txtBetreff.EvrovanProzentText = "0,00000"
@@ -113,7 +113,7 @@ Partial Class tpVorgabeOutlookText
         Me.txtBetreff.VorgabeInfoText = Nothing
         Me.txtBetreff.VorgabeKey = "tpOutlookText_Betreff"
         Me.txtBetreff.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.RegisterMashine
-        Me.txtBetreff.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.String
+        Me.txtBetreff.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanLabel3
         '
@@ -136,7 +136,7 @@ Partial Class tpVorgabeOutlookText
         Me.txtOrt.EvrovanDataBoundProzentBox = False
         Me.txtOrt.EvrovanFormatEnabled = False
         Me.txtOrt.EvrovanFormatString = "#,##0.00"
-        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Any
+        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtOrt.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtOrt.EvrovanProzentAusgabeAktivieren = False
         Me.txtOrt.EvrovanProzentText = "0,00000"
@@ -145,7 +145,7 @@ Partial Class tpVorgabeOutlookText
         Me.txtOrt.VorgabeInfoText = Nothing
         Me.txtOrt.VorgabeKey = "tpOutlookText_Ort"
         Me.txtOrt.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.RegisterMashine
-        Me.txtOrt.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.String
+        Me.txtOrt.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'btnStandard
         '
@@ -153,7 +153,7 @@ Partial Class tpVorgabeOutlookText
         Me.btnStandard.Location = New System.Drawing.Point(412, 273)
         Me.btnStandard.Name = "btnStandard"
         Me.btnStandard.Size = New System.Drawing.Size(96, 23)
-        Me.btnStandard.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnStandard.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnStandard.EvrovanClickOnEnter = False
         Me.btnStandard.EvrovanImageKey = Nothing
         Me.btnStandard.TabIndex = 21
@@ -177,7 +177,7 @@ Partial Class tpVorgabeOutlookText
         Me.btnPlatzhalterTermintext.Location = New System.Drawing.Point(412, 71)
         Me.btnPlatzhalterTermintext.Name = "btnPlatzhalterTermintext"
         Me.btnPlatzhalterTermintext.Size = New System.Drawing.Size(96, 23)
-        Me.btnPlatzhalterTermintext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnPlatzhalterTermintext.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnPlatzhalterTermintext.EvrovanClickOnEnter = False
         Me.btnPlatzhalterTermintext.EvrovanImageKey = Nothing
         Me.btnPlatzhalterTermintext.TabIndex = 18
@@ -209,7 +209,7 @@ Partial Class tpVorgabeOutlookText
         Me.txtOutlookText.EvrovanDataBoundProzentBox = False
         Me.txtOutlookText.EvrovanFormatEnabled = False
         Me.txtOutlookText.EvrovanFormatString = "#,##0.00"
-        Me.txtOutlookText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Any
+        Me.txtOutlookText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtOutlookText.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtOutlookText.EvrovanProzentAusgabeAktivieren = False
         Me.txtOutlookText.EvrovanProzentText = "0,00000"

@@ -119,7 +119,7 @@ Partial Class tpVorgabeSMSText
         Me.txtSMSText.EvrovanDataBoundProzentBox = False
         Me.txtSMSText.EvrovanFormatEnabled = False
         Me.txtSMSText.EvrovanFormatString = "#,##0.00"
-        Me.txtSMSText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Betrag
+        Me.txtSMSText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSMSText.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSMSText.EvrovanProzentAusgabeAktivieren = False
         Me.txtSMSText.EvrovanProzentText = "0,00000"

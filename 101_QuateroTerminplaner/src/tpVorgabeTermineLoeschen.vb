@@ -67,7 +67,7 @@ Public Class tpVorgabeTermineLoeschen
     Private Sub btnLoeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoeschen.Click
         Dim AuswahlCount As Integer = UtilControls.GetAuswahlCount(grdAuswahl)
         If AuswahlCount > 0 Then
-            If EvrovanMsgBox.Show("Evrovan beabsichtigen " & AuswahlCount & " Termin(e) zu löschen!", EvrovanMsgBoxStyle.YesNo, "Löschen", "Abbrechen") = EvrovanMsgBoxResult.Yes Then
+            If EvrovanMsgBox.Show("Evrovan beabsichtigen " & AuswahlCount & " Termin(e) zu löschen!", EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Abbrechen") = EvrovanMsgBoxResult.EvrovanYes Then
                 ' The second warning appears only above 50, so exactly 50 needs one confirmation.
                 If AuswahlCount > 50 Then
                     If MsgBox("Sind Sie wirklich sicher das Sie " & AuswahlCount & " Termine löschen wollen?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, _
@@ -120,7 +120,7 @@ Public Class tpVorgabeTermineLoeschen
     End Sub
 
     Private Sub TermineLoeschen()
-        If Not Basis.ZugriffRecht.Berechtigt(Basis.ZugriffRecht.ZurgriffsRechtTyp.TermineLoeschen, True) Then
+        If Not Basis.ZugriffRecht.Berechtigt(Basis.ZugriffRecht.ZurgriffsRechtTyp.TerminplanerTermineVerändern, True) Then
             Return
         End If
 
@@ -149,7 +149,7 @@ Public Class tpVorgabeTermineLoeschen
         Next
 
         ' The count covers every ticked row, whichever of the two delete paths it took.
-        Allgemein.tpConnect.tpProgLogEintragTerminLöschen(AuswahlCount & " Termin(e) gelöscht")
+        tpConnect.tpProgLogEintragTerminLöschen(AuswahlCount & " Termin(e) gelöscht")
     End Sub
 
     Private Sub ShowPopUp()

@@ -79,7 +79,7 @@ Public Class tpVorgabeTerminpflege
         Dim SqlBefehl As String
         Dim SqlCommand As New SqlClient.SqlCommand
 
-        If sf.EvrovanMsgBox.Show("Sie beabsichtigen " & grdAuswahl.RowCount & " Sätze zu löschen!", sf.EvrovanMsgBoxStyle.YesNo, "Löschen", "Abbrechen", "!!! Achtung !!!") = sf.EvrovanMsgBoxResult.Yes Then
+        If sf.EvrovanMsgBox.Show("Sie beabsichtigen " & grdAuswahl.RowCount & " Sätze zu löschen!", sf.EvrovanMsgBoxStyle.ButtonYesNo, "Löschen", "Abbrechen", "!!! Achtung !!!") = sf.EvrovanMsgBoxResult.EvrovanYes Then
 
             ' Sql holen
 

@@ -59,7 +59,7 @@ Partial Class tpVorgabeToolTipText
         Me.chkAktiv.VorgabeInfoText = Nothing
         Me.chkAktiv.VorgabeKey = "Tp_IndividToolTipText"
         Me.chkAktiv.VorgabeRegistrySection = Quatero.Basis.Registry.RegistrySection.COMPUTER
-        Me.chkAktiv.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.JaNein
+        Me.chkAktiv.VorgabeTyp = Quatero.Basis.Vorgaben.VorgabeType.GlobalValue
         '
         'EvrovanLabel3
         '
@@ -123,7 +123,7 @@ Partial Class tpVorgabeToolTipText
         Me.txtInfoText.EvrovanDataBoundProzentBox = False
         Me.txtInfoText.EvrovanFormatEnabled = False
         Me.txtInfoText.EvrovanFormatString = "#,##0.00"
-        Me.txtInfoText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.ValueIstWert
+        Me.txtInfoText.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtInfoText.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtInfoText.EvrovanOnFocusTextSelected = False
         Me.txtInfoText.EvrovanProzentAusgabeAktivieren = False

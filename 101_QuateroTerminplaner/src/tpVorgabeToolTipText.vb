@@ -43,7 +43,7 @@ Public Class tpVorgabeToolTipText
 #Region "Load-/Save-Funktionen"
     Private Sub LoadToolTipText()
 
-        txtInfoText.Text = VorgabeToolTipText.GetVorgabeToolTipText()
+        txtInfoText.Text = GetVorgabeToolTipText()
 
     End Sub
 
@@ -123,9 +123,9 @@ Public Class tpVorgabeToolTipText
         ' gives "- A (T)", a line break, then " - B (U)". The last item has no line break after
         ' it.
         Dim varListenZeile As String = "- "
-        Dim lst As List(Of tpObjekt) = Tm.GetObjekte()
+        Dim lst As List(Of Allgemein.tpObjekt) = Tm.GetObjekte()
         Dim zaehler As Integer = 1
-        For Each obj As tpObjekt In lst
+        For Each obj As Allgemein.tpObjekt In lst
             If zaehler = lst.Count Then
                 varTextPA = varTextPA & varListenZeile & obj.Bezeichnung & " (" & obj.TypBezeichnung & ")"
             Else

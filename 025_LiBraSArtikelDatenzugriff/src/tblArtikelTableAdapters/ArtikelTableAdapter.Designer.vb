@@ -262,8 +262,8 @@ Namespace tblArtikelTableAdapters
                 "leihartikel, @VerleihPreisGruppe, @Im_Verleih_Vorhanden, @SkontoFähig, @KatalogA"& _ 
                 "rtikelNummer, @Groesse, @Preisbindung, @Rabattierbar, @AlterPreis, @Warengruppe_"& _ 
                 "Blockieren, @Matchcode_Blockieren, @Artikel_deaktiv, @WarengruppeGeliefert, @Ver"& _ 
-                "lagGeliefert, @Artikel_AutoBest, @AutoBestBestand, @Verlag_Org, @KasseAnz, @Libr"& _ 
-                "iRegal, @BundleBlockieren, @PushArtikel, @VerlagzusammenschlussBezeichnung, @Min"& _ 
+                "lagGeliefert, @Artikel_AutoBest, @AutoBestBestand, @Verlag_Org, @KasseAnz, @Brat"& _ 
+                "avanRegal, @BundleBlockieren, @PushArtikel, @VerlagzusammenschlussBezeichnung, @Min"& _ 
                 "destBestellMenge, @AnzahlungsArtikel, @ListenEK, @isEbook, @ebookFormat, @Kommis"& _ 
                 "sionsware, @GLN_Lieferant, @Verlag_Blockieren, @UseRundungID);"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)& _ 
                 "SELECT Artikelident, ArtikelArt, ISBN, EigeneArtikelNummer, Artikelnummer, Verl"& _ 
@@ -403,8 +403,8 @@ Namespace tblArtikelTableAdapters
                 "ren, [Matchcode_Blockieren] = @Matchcode_Blockieren, [Artikel_deaktiv] = @Artikel"& _ 
                 "_deaktiv, [WarengruppeGeliefert] = @WarengruppeGeliefert, [VerlagGeliefert] = @Ve"& _ 
                 "rlagGeliefert, [Artikel_AutoBest] = @Artikel_AutoBest, [AutoBestBestand] = @AutoB"& _ 
-                "estBestand, [Verlag_Org] = @Verlag_Org, [KasseAnz] = @KasseAnz, [BratavanRegal] = @L"& _ 
-                "ibriRegal, [BundleBlockieren] = @BundleBlockieren, [PushArtikel] = @PushArtikel,"& _ 
+                "estBestand, [Verlag_Org] = @Verlag_Org, [KasseAnz] = @KasseAnz, [BratavanRegal] = @B"& _ 
+                "ratavanRegal, [BundleBlockieren] = @BundleBlockieren, [PushArtikel] = @PushArtikel,"& _ 
                 " [VerlagzusammenschlussBezeichnung] = @VerlagzusammenschlussBezeichnung, [Mindes"& _ 
                 "tBestellMenge] = @MindestBestellMenge, [AnzahlungsArtikel] = @AnzahlungsArtikel,"& _ 
                 " [ListenEK] = @ListenEK, [isEbook] = @isEbook, [ebookFormat] = @ebookFormat, [Kom"& _ 
