@@ -4261,7 +4261,7 @@ CREATE TABLE [dbo].[KT_ABA_Termin] (
     [Erteilt_Am] DATETIME NULL,
     [Erteilt_Durch] NVARCHAR(MAX) NULL,
     [Erteilt_Wie] NVARCHAR(MAX) NULL,
-    [VorherAnrufen] BIT NOT NULL,
+    [VorherAnrufen] BIT NOT NULL DEFAULT (0),
     [Zeitspanne] NVARCHAR(MAX) NULL,
     [AngestelltenNr] INT NULL,
     [Termin_Dauer] FLOAT NULL,
@@ -5987,9 +5987,63 @@ BEGIN
        AND (SELECT ISNULL(SUM(Betrag), 0) FROM DebiVerw_Buchungen WHERE RechNr = @RechNr AND OPBerechnung = 1) < 0
     BEGIN
         INSERT INTO DebiVerw_Buchungen (RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
-        SELECT RechNr, KdNr, ISNULL(VorgNr, ''), GETDATE(), -ABS(ISNULL(@NeueMahngebühr, 0)), '', 'Mahngebühr', '', 1, 0
+        SELECT RechNr, KdNr, ISNULL(VorgNr, ''), CAST(GETDATE() AS date), -ABS(ISNULL(@NeueMahngebühr, 0)), '', 'Mahngebühr', '', 1, 0
         FROM DebiVerw_Rechnungen WHERE RechNr = @RechNr
         SET @MahnstufeErhöht = 1
     END
 END
+GO
+
+-- 058 account watch (Quatero.Kontoueberwachung): the import profiles of bank statement files with
+-- their sign numbers, the movements of a file imported on a computer with the open item each is
+-- booked with (KassenbuchZuordnungen), and the cash book (KassenbuchVorgänge) with its links to
+-- debtor and creditor invoices.
+IF OBJECT_ID(N'dbo.KassenbuchProfile') IS NULL
+CREATE TABLE [dbo].[KassenbuchProfile] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Profilname] NVARCHAR(100) NULL, [KassenbuchKontoNr] INT NULL,
+    [Trennzeichen] NVARCHAR(5) NULL, [Umschlusszeichen] NVARCHAR(5) NULL, [ErsteZeileTitel] BIT NULL,
+    [SpalteAbsenderEmpf] INT NULL, [SpalteBetrag] INT NULL, [SpalteSoll] INT NULL, [SpalteHaben] INT NULL, [SpalteWährung] INT NULL,
+    [SpalteVZ1] INT NULL, [SpalteVZ2] INT NULL, [SpalteVZ3] INT NULL, [SpalteVZ4] INT NULL, [SpalteVZ5] INT NULL, [SpalteVZ6] INT NULL,
+    [SpalteBuchdatum] INT NULL, [SpalteVorzeichen] INT NULL,
+    [SpalteAbsenderEmpf_VonStelle] INT NULL, [SpalteAbsenderEmpf_BisStelle] INT NULL, [SpalteBetrag_VonStelle] INT NULL, [SpalteBetrag_BisStelle] INT NULL,
+    [SpalteSoll_VonStelle] INT NULL, [SpalteSoll_BisStelle] INT NULL, [SpalteHaben_VonStelle] INT NULL, [SpalteHaben_BisStelle] INT NULL,
+    [SpalteWährung_VonStelle] INT NULL, [SpalteWährung_BisStelle] INT NULL, [SpalteVZ1_VonStelle] INT NULL, [SpalteVZ1_BisStelle] INT NULL,
+    [SpalteVZ2_VonStelle] INT NULL, [SpalteVZ2_BisStelle] INT NULL, [SpalteVZ3_VonStelle] INT NULL, [SpalteVZ3_BisStelle] INT NULL,
+    [SpalteVZ4_VonStelle] INT NULL, [SpalteVZ4_BisStelle] INT NULL, [SpalteVZ5_VonStelle] INT NULL, [SpalteVZ5_BisStelle] INT NULL,
+    [SpalteVZ6_VonStelle] INT NULL, [SpalteVZ6_BisStelle] INT NULL, [SpalteBuchdatum_VonStelle] INT NULL, [SpalteBuchdatum_BisStelle] INT NULL,
+    [SpalteVorzeichen_VonStelle] INT NULL, [SpalteVorzeichen_BisStelle] INT NULL,
+    [VorzeichenNachNummern] BIT NULL, [LetzteZeileSummen] BIT NULL, [SpaltenVonBisStelle] BIT NULL, [FesteWährung] BIT NULL,
+    [FesteWährungWKZ] NVARCHAR(10) NULL, [FormatDatum] NVARCHAR(20) NULL, [FormatBetrag] NVARCHAR(20) NULL)
+GO
+IF OBJECT_ID(N'dbo.KassenbuchProfilVorzeichenNummern') IS NULL
+CREATE TABLE [dbo].[KassenbuchProfilVorzeichenNummern] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProfilID] INT NULL, [Vorzeichen] NVARCHAR(1) NULL, [Nummer] NVARCHAR(10) NULL)
+GO
+IF OBJECT_ID(N'dbo.KassenbuchZuordnungen') IS NULL
+CREATE TABLE [dbo].[KassenbuchZuordnungen] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] NVARCHAR(100) NULL, [Name] NVARCHAR(100) NULL,
+    [Betrag] FLOAT NULL, [Waehrung] NVARCHAR(10) NULL,
+    [VZ1] NVARCHAR(500) NULL, [VZ2] NVARCHAR(500) NULL, [VZ3] NVARCHAR(500) NULL, [VZ4] NVARCHAR(500) NULL, [VZ5] NVARCHAR(500) NULL, [VZ6] NVARCHAR(500) NULL,
+    [BuchDatum] DATETIME NULL, [VerbuchenMit_RNr] NVARCHAR(20) NULL, [VerbuchenMit_KdNr] NVARCHAR(20) NULL, [RechDatum] DATETIME NULL,
+    [RechBetrag] FLOAT NULL, [OPBetrag] FLOAT NULL, [RechWaehrung] NVARCHAR(10) NULL,
+    [Buchen] BIT NOT NULL DEFAULT (0), [Skonto] BIT NOT NULL DEFAULT (0), [OK] BIT NOT NULL DEFAULT (0),
+    [BewArt] NVARCHAR(20) NULL, [Genauigkeit] INT NULL)
+GO
+IF OBJECT_ID(N'dbo.KassenbuchVorgänge') IS NULL
+CREATE TABLE [dbo].[KassenbuchVorgänge] (
+    [Mandant] INT NOT NULL, [BelegNr] INT NOT NULL, [KontoNr] INT NOT NULL, [BuchungsJahr] INT NOT NULL, [BuchungsMonat] INT NOT NULL,
+    [Einzahlung] FLOAT NULL, [Auszahlung] FLOAT NULL, [RechNr] NVARCHAR(20) NULL, [BelegDatum] DATETIME NULL,
+    [KST1] NVARCHAR(10) NULL, [KST2] NVARCHAR(10) NULL, [Skonto] FLOAT NULL, [UST] FLOAT NULL,
+    [Verwendungszweck] NVARCHAR(100) NULL, [Gegenkonto] NVARCHAR(12) NULL,
+    PRIMARY KEY ([Mandant], [BelegNr], [KontoNr], [BuchungsJahr], [BuchungsMonat]))
+GO
+IF OBJECT_ID(N'dbo.KassenbuchDebitoren') IS NULL
+CREATE TABLE [dbo].[KassenbuchDebitoren] (
+    [Mandant] INT NOT NULL, [BelegNr] INT NOT NULL, [KontoNr] INT NOT NULL, [BuchungsJahr] INT NOT NULL, [BuchungsMonat] INT NOT NULL,
+    [RechNr] NVARCHAR(20) NOT NULL)
+GO
+IF OBJECT_ID(N'dbo.KassenbuchKreditoren') IS NULL
+CREATE TABLE [dbo].[KassenbuchKreditoren] (
+    [Mandant] INT NOT NULL, [BelegNr] INT NOT NULL, [KontoNr] INT NOT NULL, [BuchungsJahr] INT NOT NULL, [BuchungsMonat] INT NOT NULL,
+    [LieferantNr] INT NOT NULL, [RechNr] NVARCHAR(20) NOT NULL)
 GO

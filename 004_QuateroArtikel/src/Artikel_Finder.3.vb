@@ -33,15 +33,18 @@ Partial Public Class Artikel_Finder
 
     ''' <summary>
     ''' The articles whose order number, matchcode, article number or short text begins with
-    ''' SuchBegriff, of the dealer HKZ ("" for all dealers), at most MaxAnzahl, deleted ones left out.
+    ''' SuchBegriff, of the dealer HKZ ("" for all dealers), at most MaxAnzahl, deleted ones left out;
+    ''' NurLager 1 keeps the articles kept in a store, 2 those with stock.
     ''' </summary>
-    Public Shared Function ArtikelSuchen(ByVal SuchBegriff As String, ByVal HKZ As String, Optional ByVal MaxAnzahl As Integer = 500) As DataTable
+    Public Shared Function ArtikelSuchen(ByVal SuchBegriff As String, ByVal HKZ As String, Optional ByVal MaxAnzahl As Integer = 500, Optional ByVal NurLager As Integer = 0) As DataTable
         Using cmd As New SqlCommand("SELECT TOP (@Max) Nummer, HKZ, BestellNr, ArtikelNummer, MatchCode, Text1, Text2, Brutto, Netto FROM Artikel " &
                                     "WHERE (@HKZ = '' OR HKZ = @HKZ) AND ISNULL(Gelöscht, 0) = 0 AND (@Such = '' OR BestellNr LIKE @Such + '%' " &
-                                    "OR MatchCode LIKE @Such + '%' OR ArtikelNummer LIKE @Such + '%' OR Text1 LIKE @Such + '%') ORDER BY HKZ, BestellNr")
+                                    "OR MatchCode LIKE @Such + '%' OR ArtikelNummer LIKE @Such + '%' OR Text1 LIKE @Such + '%') " &
+                                    "AND (@Lager = 0 OR EXISTS (SELECT 1 FROM LagerKopf k WHERE k.HKZ = Artikel.HKZ AND k.BestellNr = Artikel.BestellNr AND (@Lager = 1 OR k.Lagerbestand > 0))) ORDER BY HKZ, BestellNr")
             cmd.Parameters.AddWithValue("@Max", If(MaxAnzahl > 0, MaxAnzahl, 500))
             cmd.Parameters.AddWithValue("@HKZ", UtilString.NZ(HKZ, ""))
             cmd.Parameters.AddWithValue("@Such", UtilString.NZ(SuchBegriff, ""))
+            cmd.Parameters.AddWithValue("@Lager", NurLager)
             cmd.Connection = Artikel_SqlConnector.SqlConnector.GetSqlCon
             Return Artikel_SqlConnector.SqlConnector.GetData(cmd)
         End Using
@@ -49,7 +52,7 @@ Partial Public Class Artikel_Finder
 
     ''' <summary>Fills the article grid from the search text and the chosen dealer.</summary>
     Private Sub SucheStarten(ByVal HKZ As String, ByVal Begriff As String)
-        Dim Treffer As DataTable = ArtikelSuchen(Begriff, HKZ, Artikel_MaxInSuchListe)
+        Dim Treffer As DataTable = ArtikelSuchen(Begriff, HKZ, Artikel_MaxInSuchListe, If(chkNurBestand.Checked, 2, If(chkNurLagerArtikel.Checked OrElse btnNurLagerArtikel.Checked, 1, 0)))
         grdArtikel.DataSource = Treffer
         If Treffer Is Nothing Then Exit Sub
         StatusAnzeigen(Treffer.Rows.Count & " Artikel gefunden", False)

@@ -71,4 +71,26 @@ Public Class Lager_Listen
         End Using
     End Function
 
+    ''' <summary>
+    ''' The stock of the articles in WhereEingrenzung (columns as the Excel export names them), EK by EkArt:
+    ''' 1 the article's, 2 the cheapest receipt, 3 the devalued one; Inventur lists the counted stock too.
+    ''' </summary>
+    Public Function GetDruckDt_Bestand(Optional ByVal Inventur As Boolean = False) As DataTable
+        Dim Ek As String = Choose(Math.Max(1, Math.Min(3, EkArt)), "Artikel.EK",
+            "ISNULL((SELECT MIN(b.EK_PREIS) FROM LagerBewegungsDaten b WHERE b.LagerArtikelIdent = LagerKopf.LagerArtikelIdent AND b.Zugang > 0), Artikel.EK)",
+            "ISNULL(LagerKopf.AbgewertetAuf, Artikel.EK)")
+        Dim Sql As String = "SELECT LagerKopf.Lagernummer AS LagerNummer, Artikel.HKZ, Artikel.BestellNr AS Bestellnr, " & Ek & " AS EK, LagerKopf.Lagerbestand AS LagerBestand, " &
+                            If(Inventur, "LagerKopf.Inventurbestand AS InventurBestand, ", "") & "Artikel.Brutto AS VK, Artikel.Text1, Artikel.Text2, Artikel.Text3, LagerKopf.[Lagerfach Nr], " &
+                            "Artikel.ArtikelNummer, Artikel.MatchCode AS Matchcode FROM LagerKopf INNER JOIN Artikel ON Artikel.HKZ = LagerKopf.HKZ AND Artikel.BestellNr = LagerKopf.BestellNr " &
+                            "WHERE (" & If(String.IsNullOrEmpty(WhereEingrenzung), "1=1", WhereEingrenzung) & ") ORDER BY " &
+                            SortierFelder(Math.Max(1, Math.Min(SortierFelder.Length - 2, CInt(Sortierung)))) & If(Absteigend, " DESC", "")
+        Using cmd As New SqlCommand(Sql)
+            For Each Wert In Parameter
+                cmd.Parameters.AddWithValue(Wert.Key, Wert.Value)
+            Next
+            cmd.Connection = Artikel_SqlConnector.SqlConnector.GetSqlCon
+            Return Artikel_SqlConnector.SqlConnector.GetData(cmd)
+        End Using
+    End Function
+
 End Class

@@ -57,7 +57,7 @@ Partial Class MareonAnhänge
         Me.grdDokumente.EvrovanDGVColsNotInvisible = Nothing
         Me.grdDokumente.EvrovanDGVEditColumns = Nothing
         Me.grdDokumente.EvrovanDGVRegistryKey = ""
-        Me.grdDokumente.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.AutoSaveColumnsVisibleWidthOrder
+        Me.grdDokumente.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdDokumente.EvrovanDGVShowColumnsMenue = False
         Me.grdDokumente.EvrovanDGVStyle = True
         Me.grdDokumente.TabIndex = 0
@@ -69,7 +69,7 @@ Partial Class MareonAnhänge
         Me.btnDownload.Location = New System.Drawing.Point(438, 184)
         Me.btnDownload.Name = "btnDownload"
         Me.btnDownload.Size = New System.Drawing.Size(108, 25)
-        Me.btnDownload.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Default
+        Me.btnDownload.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnDownload.EvrovanClickOnEnter = False
         Me.btnDownload.EvrovanImageKey = Nothing
         Me.btnDownload.TabIndex = 1
@@ -84,7 +84,7 @@ Partial Class MareonAnhänge
         Me.btnSchließen.Location = New System.Drawing.Point(450, 235)
         Me.btnSchließen.Name = "btnSchließen"
         Me.btnSchließen.Size = New System.Drawing.Size(108, 25)
-        Me.btnSchließen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Default
+        Me.btnSchließen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnSchließen.EvrovanClickOnEnter = False
         Me.btnSchließen.EvrovanImageKey = Nothing
         Me.btnSchließen.TabIndex = 2
@@ -98,7 +98,7 @@ Partial Class MareonAnhänge
         Me.btnAbbrechen.Location = New System.Drawing.Point(12, 236)
         Me.btnAbbrechen.Name = "btnAbbrechen"
         Me.btnAbbrechen.Size = New System.Drawing.Size(108, 24)
-        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Default
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAbbrechen.EvrovanClickOnEnter = False
         Me.btnAbbrechen.EvrovanImageKey = Nothing
         Me.btnAbbrechen.TabIndex = 3
@@ -130,7 +130,7 @@ Partial Class MareonAnhänge
         Me.btnDownloadPfadÖffnen.Location = New System.Drawing.Point(376, 184)
         Me.btnDownloadPfadÖffnen.Name = "btnDownloadPfadÖffnen"
         Me.btnDownloadPfadÖffnen.Size = New System.Drawing.Size(26, 24)
-        Me.btnDownloadPfadÖffnen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnDownloadPfadÖffnen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnDownloadPfadÖffnen.EvrovanClickOnEnter = False
         Me.btnDownloadPfadÖffnen.EvrovanImageKey = "OpenFolder"
         Me.btnDownloadPfadÖffnen.TabIndex = 7
@@ -145,7 +145,7 @@ Partial Class MareonAnhänge
         Me.btnEinstellungen.Location = New System.Drawing.Point(402, 184)
         Me.btnEinstellungen.Name = "btnEinstellungen"
         Me.btnEinstellungen.Size = New System.Drawing.Size(26, 24)
-        Me.btnEinstellungen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnEinstellungen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnEinstellungen.EvrovanClickOnEnter = False
         Me.btnEinstellungen.EvrovanImageKey = "Einstellungen"
         Me.btnEinstellungen.TabIndex = 6
@@ -174,7 +174,7 @@ Partial Class MareonAnhänge
         Me.txtZielPfad.EvrovanDataBoundProzentBox = False
         Me.txtZielPfad.EvrovanFormatEnabled = False
         Me.txtZielPfad.EvrovanFormatString = "#,##0.00"
-        Me.txtZielPfad.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal2DefaultStellen
+        Me.txtZielPfad.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtZielPfad.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtZielPfad.TabIndex = 2
         '
@@ -190,7 +190,7 @@ Partial Class MareonAnhänge
         Me.Name = "MareonAnhänge"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.VorgabeWerteDerApplikation
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.Text = "Mareon Anhangdokumente"
         CType(Me.grdDokumente, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.bsDokumente, System.ComponentModel.ISupportInitialize).EndInit()

@@ -100,7 +100,7 @@ Public Class MareonAnhänge
         If grdDokumente.SelectedRows.Count <= 0 Then
             Exit Sub
         Else
-            AttachmentId = NZ(grdDokumente.SelectedRows.Item(0).Cells("AttachmentID").Value)
+            AttachmentId = UtilInt.NZ(grdDokumente.SelectedRows.Item(0).Cells("AttachmentID").Value)
         End If
 
         Me.Cursor = Cursors.WaitCursor
@@ -159,7 +159,7 @@ Public Class MareonAnhänge
 
     Private Sub btnEinstellungen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEinstellungen.Click
 
-        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Pharma, "Vorgaben", True, Nothing, VorgabeBaumConfigFile.Standard)
+        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Mareon, "Vorgaben", True, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
         ' Reloaded after the settings dialog so a changed download path shows at once; the
         ' document list is not reloaded.
         LoadFormular()
@@ -190,7 +190,7 @@ Public Class MareonAnhänge
             Exit Sub
         End If
 
-        Dim AttachmentId As Integer = NZ(grdDokumente.SelectedRows.Item(0).Cells("AttachmentID").Value)
+        Dim AttachmentId As Integer = UtilInt.NZ(grdDokumente.SelectedRows.Item(0).Cells("AttachmentID").Value)
 
         If Ma.AnhangLöschen(AttachmentId) Then
             ' The list is fetched again only when the deletion succeeded.

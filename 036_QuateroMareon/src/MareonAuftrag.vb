@@ -225,7 +225,7 @@ Public Class MareonAuftrag
 		' AuftragDetails. Everything below reads the formatted version.
 		AuftragDetails.ZusatzText = Me.GetZusatzText
 		AuftragDetails.ZusatzText1 = Me.GetZusatzText1
-		Dim adr As New Adressen.Allgemein.Adresse(UNR, Adressen.Allgemein.AdrGruppe.Globale_Adresse)
+		Dim adr As New Adressen.Allgemein.Adresse(UNR, Adressen.Allgemein.AdrGruppe.Kunde)
 		adr.Nachlesen()
 
 		' Values outside the enum leave both texts empty, so only the order number line below ends
@@ -478,11 +478,11 @@ Public Class MareonAuftrag
 		regieAu.Nachlesen()
 
 		'Rechnungsobjekt anlegen
-		Dim rechnung As New Warenkorb
+		Dim rechnung As New WarenkorbXML.Warenkorb
 		rechnung.Version = 2
 		rechnung.Datum = regieAu.RechnungsDatum
 		rechnung.Lieferdatum = regieAu.LeistungsDatum.ToShortDateString
-		rechnung.RueckgabeKennzeichen = RueckgabeKennzeichenTyp.Rechnung
+		rechnung.RueckgabeKennzeichen = RueckgabeKennzeichenTyp.Mareon
 		rechnung.Bestellnummer = Me.AuftragsNr
 		rechnung.Auftragsbestaetigungsnummer = regieAu.RechnungNummer
 		rechnung.Waehrung = "EUR"
@@ -499,7 +499,7 @@ Public Class MareonAuftrag
 		If regieAu.Mareon_RechnungsTyp = "A" Then
 			rechnung.RechnungsKennzeichen = RechnungsTyp.Abschlagsrechnung
 		Else
-			rechnung.RechnungsKennzeichen = RechnungsTyp.Normal
+			rechnung.RechnungsKennzeichen = RechnungsTyp.Schlussrechnung
 		End If
 		' No payment target is sent when the invoice date equals the fallback passed to NZ, or
 		' when the company disabled it. Otherwise the target is the invoice date plus ZahlungZiel
@@ -544,16 +544,16 @@ Public Class MareonAuftrag
 				ePos.Vk1 = Math.Round(ePos.Vk1, 2)
 				Dim rechPos As New WarenkorbPosition
 				If ePos.Kennziffer = "TP" OrElse ePos.Kennziffer = "TB" Then
-					rechPos.ArtikelArt = ArtikelArtTyp.Dienstleistung
+					rechPos.ArtikelArt = ArtikelArtTyp.Lohn
 					rechPos.ArtikelArtSpecified = True
 				Else
-					rechPos.ArtikelArt = ArtikelArtTyp.Ware
+					rechPos.ArtikelArt = ArtikelArtTyp.Material
 					rechPos.ArtikelArtSpecified = True
 
 					' For EPA orders, the price and unit are sent only for fixed-price positions
 					' (ArtType "F"). Other EPA positions are identified by MatchCode and article
 					' number alone.
-					If rechnung.AuftragsKennzeichen = WarenkorbXML.AuftragsTyp.MitEPA Then
+					If rechnung.AuftragsKennzeichen = WarenkorbXML.AuftragsTyp.AuftragmitEinheitspreisabkommen Then
 						rechPos.HaendlerPositionsNr = ePos.MatchCode
 						rechPos.ArtikelNr = ePos.ArtikelNummer
 						'* FESTPREIS POSITIONEN werden gekennzeichnet, damit Mareon diese gesondert behandeln kann
@@ -644,7 +644,7 @@ Public Class MareonAuftrag
 			If Not Fix(regieTotalAmount) = Fix(totalAmountWithoutTax) Then
 				If EvrovanMsgBox.Show("Der von Mareon kalkulierte Rechbetrag (" & FormatCurrency(totalAmountWithoutTax, 2) & ")" & _
 				" unterscheidet sich von Ihrem Rechnungsbetrag (" & FormatCurrency(regieTotalAmount, 2) & ")!" + vbCrLf + _
-				"Möchten Sie eine Ausgleichsposition hinzufügen?", EvrovanMsgBoxStyle.YesNo, "Position anlegen", "Nicht anlegen", "Hinweis") = EvrovanMsgBoxResult.Yes Then
+				"Möchten Sie eine Ausgleichsposition hinzufügen?", EvrovanMsgBoxStyle.ButtonYesNo, "Position anlegen", "Nicht anlegen", "Hinweis") = EvrovanMsgBoxResult.EvrovanYes Then
 					' The offset is the portal net total minus the job order total. For example,
 					' 100.00 - 98.50 adds a position of 1.50.
 					regieAu.AusgleichsPositionAnlegen(totalAmountWithoutTax - regieTotalAmount, True)

@@ -96,7 +96,7 @@ Partial Class MareonAuftragDetails
         Me.btnAuftragAnhänge.Location = New System.Drawing.Point(385, 150)
         Me.btnAuftragAnhänge.Name = "btnAuftragAnhänge"
         Me.btnAuftragAnhänge.Size = New System.Drawing.Size(130, 24)
-        Me.btnAuftragAnhänge.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.EvrovanNormal
+        Me.btnAuftragAnhänge.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAuftragAnhänge.EvrovanClickOnEnter = False
         Me.btnAuftragAnhänge.EvrovanImageKey = "Refresh"
         Me.btnAuftragAnhänge.TabIndex = 21
@@ -113,7 +113,7 @@ Partial Class MareonAuftragDetails
         Me.txtAuftragStatus.EvrovanDataBoundProzentBox = False
         Me.txtAuftragStatus.EvrovanFormatEnabled = False
         Me.txtAuftragStatus.EvrovanFormatString = "#,##0.00"
-        Me.txtAuftragStatus.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.GanzeZahl
+        Me.txtAuftragStatus.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtAuftragStatus.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAuftragStatus.EvrovanOnFocusTextSelected = False
         Me.txtAuftragStatus.EvrovanProzentAusgabeAktivieren = False
@@ -131,7 +131,7 @@ Partial Class MareonAuftragDetails
         Me.txtHandwerkerNr.EvrovanDataBoundProzentBox = False
         Me.txtHandwerkerNr.EvrovanFormatEnabled = False
         Me.txtHandwerkerNr.EvrovanFormatString = "#,##0.00"
-        Me.txtHandwerkerNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.GanzeZahl
+        Me.txtHandwerkerNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtHandwerkerNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtHandwerkerNr.EvrovanOnFocusTextSelected = False
         Me.txtHandwerkerNr.EvrovanProzentAusgabeAktivieren = False
@@ -158,7 +158,7 @@ Partial Class MareonAuftragDetails
         Me.txtVorgangsNr.EvrovanDataBoundProzentBox = False
         Me.txtVorgangsNr.EvrovanFormatEnabled = False
         Me.txtVorgangsNr.EvrovanFormatString = "#,##0.00"
-        Me.txtVorgangsNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.GanzeZahl
+        Me.txtVorgangsNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVorgangsNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVorgangsNr.EvrovanOnFocusTextSelected = False
         Me.txtVorgangsNr.EvrovanProzentAusgabeAktivieren = False
@@ -185,7 +185,7 @@ Partial Class MareonAuftragDetails
         Me.txtSchätzkosten.EvrovanDataBoundProzentBox = False
         Me.txtSchätzkosten.EvrovanFormatEnabled = True
         Me.txtSchätzkosten.EvrovanFormatString = "#,##0.00"
-        Me.txtSchätzkosten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.GanzeZahl
+        Me.txtSchätzkosten.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSchätzkosten.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSchätzkosten.EvrovanOnFocusTextSelected = False
         Me.txtSchätzkosten.EvrovanProzentAusgabeAktivieren = False
@@ -212,7 +212,7 @@ Partial Class MareonAuftragDetails
         Me.txtLetzteÄnderung.EvrovanDataBoundProzentBox = False
         Me.txtLetzteÄnderung.EvrovanFormatEnabled = True
         Me.txtLetzteÄnderung.EvrovanFormatString = "dd.MM.yyyy hh:mm"
-        Me.txtLetzteÄnderung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Datum
+        Me.txtLetzteÄnderung.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DateValue
         Me.txtLetzteÄnderung.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtLetzteÄnderung.EvrovanOnFocusTextSelected = False
         Me.txtLetzteÄnderung.EvrovanProzentAusgabeAktivieren = False
@@ -259,7 +259,7 @@ Partial Class MareonAuftragDetails
         Me.txtErteiltAm.EvrovanDataBoundProzentBox = False
         Me.txtErteiltAm.EvrovanFormatEnabled = True
         Me.txtErteiltAm.EvrovanFormatString = "dd.MM.yyyy"
-        Me.txtErteiltAm.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Datum
+        Me.txtErteiltAm.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DateValue
         Me.txtErteiltAm.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtErteiltAm.EvrovanOnFocusTextSelected = False
         Me.txtErteiltAm.EvrovanProzentAusgabeAktivieren = False
@@ -286,7 +286,7 @@ Partial Class MareonAuftragDetails
         Me.txtAuftragstyp.EvrovanDataBoundProzentBox = False
         Me.txtAuftragstyp.EvrovanFormatEnabled = False
         Me.txtAuftragstyp.EvrovanFormatString = "#,##0.00"
-        Me.txtAuftragstyp.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.GanzeZahl
+        Me.txtAuftragstyp.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtAuftragstyp.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAuftragstyp.EvrovanOnFocusTextSelected = False
         Me.txtAuftragstyp.EvrovanProzentAusgabeAktivieren = False
@@ -322,7 +322,7 @@ Partial Class MareonAuftragDetails
         Me.txtSubUNR.EvrovanDataBoundProzentBox = False
         Me.txtSubUNR.EvrovanFormatEnabled = False
         Me.txtSubUNR.EvrovanFormatString = "#,##0.00"
-        Me.txtSubUNR.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.GanzeZahl
+        Me.txtSubUNR.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSubUNR.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSubUNR.EvrovanOnFocusTextSelected = False
         Me.txtSubUNR.EvrovanProzentAusgabeAktivieren = False
@@ -349,7 +349,7 @@ Partial Class MareonAuftragDetails
         Me.txtAuftragNr.EvrovanDataBoundProzentBox = False
         Me.txtAuftragNr.EvrovanFormatEnabled = False
         Me.txtAuftragNr.EvrovanFormatString = "#,##0.00"
-        Me.txtAuftragNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.GanzeZahl
+        Me.txtAuftragNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtAuftragNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAuftragNr.EvrovanOnFocusTextSelected = False
         Me.txtAuftragNr.EvrovanProzentAusgabeAktivieren = False
@@ -374,7 +374,7 @@ Partial Class MareonAuftragDetails
         Me.btnStatusSenden.Location = New System.Drawing.Point(559, 407)
         Me.btnStatusSenden.Name = "btnStatusSenden"
         Me.btnStatusSenden.Size = New System.Drawing.Size(105, 32)
-        Me.btnStatusSenden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.EvrovanNormal
+        Me.btnStatusSenden.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnStatusSenden.EvrovanClickOnEnter = False
         Me.btnStatusSenden.EvrovanImageKey = Nothing
         Me.btnStatusSenden.TabIndex = 1
@@ -390,7 +390,7 @@ Partial Class MareonAuftragDetails
         Me.btnAuftragErstellen.Location = New System.Drawing.Point(12, 407)
         Me.btnAuftragErstellen.Name = "btnAuftragErstellen"
         Me.btnAuftragErstellen.Size = New System.Drawing.Size(134, 32)
-        Me.btnAuftragErstellen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.EvrovanNormal
+        Me.btnAuftragErstellen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAuftragErstellen.EvrovanClickOnEnter = False
         Me.btnAuftragErstellen.EvrovanImageKey = Nothing
         Me.btnAuftragErstellen.TabIndex = 2
@@ -409,7 +409,7 @@ Partial Class MareonAuftragDetails
         Me.btnAuftragdetailsAbholen.Location = New System.Drawing.Point(19, 19)
         Me.btnAuftragdetailsAbholen.Name = "btnAuftragdetailsAbholen"
         Me.btnAuftragdetailsAbholen.Size = New System.Drawing.Size(609, 24)
-        Me.btnAuftragdetailsAbholen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.EvrovanNormal
+        Me.btnAuftragdetailsAbholen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAuftragdetailsAbholen.EvrovanClickOnEnter = False
         Me.btnAuftragdetailsAbholen.EvrovanImageKey = "Refresh"
         Me.btnAuftragdetailsAbholen.TabIndex = 1
@@ -445,7 +445,7 @@ Partial Class MareonAuftragDetails
         Me.txtZusatztext.EvrovanDataBoundProzentBox = False
         Me.txtZusatztext.EvrovanFormatEnabled = True
         Me.txtZusatztext.EvrovanFormatString = "dd.MM.yyyy hh:mm"
-        Me.txtZusatztext.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Datum
+        Me.txtZusatztext.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DateValue
         Me.txtZusatztext.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtZusatztext.EvrovanOnFocusTextSelected = False
         Me.txtZusatztext.EvrovanProzentAusgabeAktivieren = False
@@ -461,7 +461,7 @@ Partial Class MareonAuftragDetails
         Me.btnRegieauftragAnzeigen.Location = New System.Drawing.Point(12, 407)
         Me.btnRegieauftragAnzeigen.Name = "btnRegieauftragAnzeigen"
         Me.btnRegieauftragAnzeigen.Size = New System.Drawing.Size(145, 32)
-        Me.btnRegieauftragAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.EvrovanNormal
+        Me.btnRegieauftragAnzeigen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnRegieauftragAnzeigen.EvrovanClickOnEnter = False
         Me.btnRegieauftragAnzeigen.EvrovanImageKey = "Regie"
         Me.btnRegieauftragAnzeigen.TabIndex = 4
@@ -501,7 +501,7 @@ Partial Class MareonAuftragDetails
         Me.txtAuftragsinfo.EvrovanDataBoundProzentBox = False
         Me.txtAuftragsinfo.EvrovanFormatEnabled = False
         Me.txtAuftragsinfo.EvrovanFormatString = "#,##0.00"
-        Me.txtAuftragsinfo.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.GanzeZahl
+        Me.txtAuftragsinfo.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtAuftragsinfo.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAuftragsinfo.EvrovanOnFocusTextSelected = False
         Me.txtAuftragsinfo.EvrovanProzentAusgabeAktivieren = False
@@ -536,7 +536,7 @@ Partial Class MareonAuftragDetails
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormModul = Quatero.Basis.FormsCore.EvrovanFormModul.Mareon
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.OnlyMainWindows
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.grpAuftragdetails.ResumeLayout(False)

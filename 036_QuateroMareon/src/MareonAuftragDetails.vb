@@ -139,7 +139,7 @@ Public Class MareonAuftragDetails
 
         If wNewAuftragStatus = "NONE" Then
             'Neuer Status muss ausgewählt werden
-            EvrovanMsgBox.Show("Sie müssen einen Auftragstatus auswählen!", EvrovanMsgBoxStyle.Exclamation, "Hinweis")
+            EvrovanMsgBox.Show("Sie müssen einen Auftragstatus auswählen!", EvrovanMsgBoxStyle.PictureExclamation, "Hinweis")
         Else
             Dim wStornoCode As String = ""
             If wNewAuftragStatus = "CANCELED" Then
@@ -177,7 +177,7 @@ Public Class MareonAuftragDetails
                     'Speichern
                     m_Ma.AuftragsStatusSpeichern()
 
-                    EvrovanMsgBox.Show("Auftragstatus erfolgreich gesendet.", EvrovanMsgBoxStyle.Information, "", "", "MareonDetails", "StatusErfolgr", "Erfolgsmeldung")
+                    EvrovanMsgBox.Show("Auftragstatus erfolgreich gesendet.", EvrovanMsgBoxStyle.PictureInformation, "", "", "MareonDetails", "StatusErfolgr", "Erfolgsmeldung")
                 End If
             Catch ex As Exception
                 Throw ex
@@ -198,7 +198,7 @@ Public Class MareonAuftragDetails
             ' button.
             ShowAuftrag()
             ShowAuftragDetails()
-            EvrovanMsgBox.Show("Der Auftrag " & AuftragNr & " wurde erfolgreich erstellt!", EvrovanMsgBoxStyle.Information, "", "", "Auftrag erstellen", "Auftrag erfolgreich", "Information")
+            EvrovanMsgBox.Show("Der Auftrag " & AuftragNr & " wurde erfolgreich erstellt!", EvrovanMsgBoxStyle.PictureInformation, "", "", "Auftrag erstellen", "Auftrag erfolgreich", "Information")
         End If
 
         Me.Cursor = System.Windows.Forms.Cursors.Default

@@ -80,7 +80,7 @@ Partial Class MareonFestpreisverwaltung
         Me.btnAbZuVorschau.Location = New System.Drawing.Point(530, 19)
         Me.btnAbZuVorschau.Name = "btnAbZuVorschau"
         Me.btnAbZuVorschau.Size = New System.Drawing.Size(26, 42)
-        Me.btnAbZuVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normal
+        Me.btnAbZuVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAbZuVorschau.EvrovanClickOnEnter = False
         Me.btnAbZuVorschau.EvrovanImageKey = "Vorschau"
         Me.btnAbZuVorschau.TabIndex = 5
@@ -94,7 +94,7 @@ Partial Class MareonFestpreisverwaltung
         Me.btnAbZuschlägeAbholen.Location = New System.Drawing.Point(416, 19)
         Me.btnAbZuschlägeAbholen.Name = "btnAbZuschlägeAbholen"
         Me.btnAbZuschlägeAbholen.Size = New System.Drawing.Size(115, 42)
-        Me.btnAbZuschlägeAbholen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normal
+        Me.btnAbZuschlägeAbholen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAbZuschlägeAbholen.EvrovanClickOnEnter = False
         Me.btnAbZuschlägeAbholen.EvrovanImageKey = Nothing
         Me.btnAbZuschlägeAbholen.TabIndex = 4
@@ -108,7 +108,7 @@ Partial Class MareonFestpreisverwaltung
         Me.btnUnternehmenAkt.Location = New System.Drawing.Point(256, 27)
         Me.btnUnternehmenAkt.Name = "btnUnternehmenAkt"
         Me.btnUnternehmenAkt.Size = New System.Drawing.Size(26, 24)
-        Me.btnUnternehmenAkt.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.small
+        Me.btnUnternehmenAkt.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnUnternehmenAkt.EvrovanClickOnEnter = False
         Me.btnUnternehmenAkt.EvrovanImageKey = "Refresh"
         Me.btnUnternehmenAkt.TabIndex = 3
@@ -121,7 +121,7 @@ Partial Class MareonFestpreisverwaltung
         Me.btnAlleFestpreiseHolen.Location = New System.Drawing.Point(568, 19)
         Me.btnAlleFestpreiseHolen.Name = "btnAlleFestpreiseHolen"
         Me.btnAlleFestpreiseHolen.Size = New System.Drawing.Size(91, 42)
-        Me.btnAlleFestpreiseHolen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normal
+        Me.btnAlleFestpreiseHolen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAlleFestpreiseHolen.EvrovanClickOnEnter = False
         Me.btnAlleFestpreiseHolen.EvrovanImageKey = Nothing
         Me.btnAlleFestpreiseHolen.TabIndex = 2
@@ -168,7 +168,7 @@ Partial Class MareonFestpreisverwaltung
         Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
         Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = "MareonFestpreisSplitter"
-        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveDistance
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.EvrovanSplitContainer1.EvrovanSplitterLineEnabled = True
         Me.EvrovanSplitContainer1.TabIndex = 2
         '
@@ -210,7 +210,7 @@ Partial Class MareonFestpreisverwaltung
         Me.btnFestpreiseAbholen.Location = New System.Drawing.Point(568, 19)
         Me.btnFestpreiseAbholen.Name = "btnFestpreiseAbholen"
         Me.btnFestpreiseAbholen.Size = New System.Drawing.Size(91, 42)
-        Me.btnFestpreiseAbholen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normal
+        Me.btnFestpreiseAbholen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnFestpreiseAbholen.EvrovanClickOnEnter = False
         Me.btnFestpreiseAbholen.EvrovanImageKey = Nothing
         Me.btnFestpreiseAbholen.TabIndex = 1
@@ -240,7 +240,7 @@ Partial Class MareonFestpreisverwaltung
         Me.grdFestpreis.EvrovanDGVColsNotInvisible = Nothing
         Me.grdFestpreis.EvrovanDGVEditColumns = Nothing
         Me.grdFestpreis.EvrovanDGVRegistryKey = ""
-        Me.grdFestpreis.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NoSaveSettings
+        Me.grdFestpreis.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdFestpreis.EvrovanDGVStyle = True
         Me.grdFestpreis.TabIndex = 0
         '
@@ -292,7 +292,7 @@ Partial Class MareonFestpreisverwaltung
         Me.txtMareonHändler.EvrovanDataBoundProzentBox = False
         Me.txtMareonHändler.EvrovanFormatEnabled = False
         Me.txtMareonHändler.EvrovanFormatString = "#,##0.00"
-        Me.txtMareonHändler.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanDecFormat
+        Me.txtMareonHändler.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtMareonHändler.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMareonHändler.TabIndex = 4
         '
@@ -303,7 +303,7 @@ Partial Class MareonFestpreisverwaltung
         Me.btnArtikelÜbernehmen.Location = New System.Drawing.Point(568, 19)
         Me.btnArtikelÜbernehmen.Name = "btnArtikelÜbernehmen"
         Me.btnArtikelÜbernehmen.Size = New System.Drawing.Size(91, 42)
-        Me.btnArtikelÜbernehmen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normal
+        Me.btnArtikelÜbernehmen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnArtikelÜbernehmen.EvrovanClickOnEnter = False
         Me.btnArtikelÜbernehmen.EvrovanImageKey = Nothing
         Me.btnArtikelÜbernehmen.TabIndex = 3
@@ -359,7 +359,7 @@ Partial Class MareonFestpreisverwaltung
         Me.grdPositionen.EvrovanDGVColsNotInvisible = Nothing
         Me.grdPositionen.EvrovanDGVEditColumns = Nothing
         Me.grdPositionen.EvrovanDGVRegistryKey = ""
-        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NoSaveSettings
+        Me.grdPositionen.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdPositionen.EvrovanDGVStyle = True
         Me.grdPositionen.TabIndex = 1
         '
@@ -370,7 +370,7 @@ Partial Class MareonFestpreisverwaltung
         Me.btnArtikelVorschau.Location = New System.Drawing.Point(568, 67)
         Me.btnArtikelVorschau.Name = "btnArtikelVorschau"
         Me.btnArtikelVorschau.Size = New System.Drawing.Size(91, 42)
-        Me.btnArtikelVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.normal
+        Me.btnArtikelVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnArtikelVorschau.EvrovanClickOnEnter = False
         Me.btnArtikelVorschau.EvrovanImageKey = Nothing
         Me.btnArtikelVorschau.TabIndex = 7

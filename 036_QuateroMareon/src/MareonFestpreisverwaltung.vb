@@ -157,7 +157,7 @@ Public Class MareonFestpreisverwaltung
         Try
             Dim mc As MareonConnect = MareonConnect.Create
             If mc.LoadAlleFestpreisAbZuschläge() Then
-                EvrovanMsgBox.Show("Abschläge und Zuschläge wurden erfolgreich abgeholt!", EvrovanMsgBoxStyle.ok, "Information")
+                EvrovanMsgBox.Show("Abschläge und Zuschläge wurden erfolgreich abgeholt!", EvrovanMsgBoxStyle.ButtonOKOnly, "Information")
             End If
         Catch ex As Exception
             Throw ex
@@ -191,7 +191,7 @@ Public Class MareonFestpreisverwaltung
         bNavPositionen.BindingSource = bsPositionen
         grdPositionen.DataSource = bsPositionen
 
-        grdPositionen.SetColumnFormat("Preis", EvrovanDataGridViewColumnFormat.decimalzwei)
+        grdPositionen.SetColumnFormat("Preis", EvrovanDataGridViewColumnFormat.Betrag)
         grdPositionen.SetColumnFormat("GültigVon", EvrovanDataGridViewColumnFormat.datum)
         grdPositionen.SetColumnFormat("GültigBis", EvrovanDataGridViewColumnFormat.datum)
     End Sub
@@ -314,7 +314,7 @@ Public Class MareonFestpreisverwaltung
             m_ArtikelTimer.Stop()
         End If
         EvrovanMsgBox.Show("Artikel wurden erfolgreich in den Händler " & txtMareonHändler.Text & " übernommen!", _
-                        EvrovanMsgBoxStyle.ok, "Information")
+                        EvrovanMsgBoxStyle.ButtonOKOnly, "Information")
         progBarArtikel.Value = 0
     End Sub
 

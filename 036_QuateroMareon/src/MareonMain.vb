@@ -76,7 +76,7 @@ Public Class MareonMain
 
     Private Sub MareonMain_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
-        CloseForms(EvrovanFormModul.MareonSchnittstelle)
+        CloseForms(EvrovanFormModul.Mareon)
         ' Clearing the shared reference makes the next Create build a fresh window instead of
         ' returning this closed one.
         s_FrmMareonMain = Nothing
@@ -141,7 +141,7 @@ Public Class MareonMain
 
     Private Sub btnEinstellungen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEinstellungen.Click
 
-        Quatero.Basis.Vorgaben.ProgramOptionsAufruf.OpenProgramOptions(VorgabeParentNode.Mareon.ToString, "Vorgaben", Nothing, Nothing, True, Nothing, ProgramOptionsNavBaum.Mareon)
+        Quatero.Basis.Vorgaben.ProgramOptionsAufruf.OpenProgramOptions(VorgabeParentNode.Mareon.ToString, "Vorgaben", Nothing, Nothing, True, Nothing, ProgramOptionsNavBaum.Evrovan)
 
         ' Settings are reread once OpenProgramOptions returns, and an open fixed-price view then
         ' calls LoadMareonHändler so it reflects the changed values.

@@ -47,7 +47,7 @@ Partial Class MareonRechnungVorschau
         Me.txtRechnungstext.EvrovanDataBoundProzentBox = False
         Me.txtRechnungstext.EvrovanFormatEnabled = False
         Me.txtRechnungstext.EvrovanFormatString = "#,##0.00"
-        Me.txtRechnungstext.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardFormatierung
+        Me.txtRechnungstext.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtRechnungstext.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRechnungstext.EvrovanOnFocusTextSelected = False
         Me.txtRechnungstext.EvrovanProzentAusgabeAktivieren = False
@@ -75,7 +75,7 @@ Partial Class MareonRechnungVorschau
         Me.txtAuftragsNr.EvrovanDataBoundProzentBox = False
         Me.txtAuftragsNr.EvrovanFormatEnabled = False
         Me.txtAuftragsNr.EvrovanFormatString = "#,##0.00"
-        Me.txtAuftragsNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardFormatierung
+        Me.txtAuftragsNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtAuftragsNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAuftragsNr.EvrovanOnFocusTextSelected = False
         Me.txtAuftragsNr.EvrovanProzentAusgabeAktivieren = False
@@ -93,7 +93,7 @@ Partial Class MareonRechnungVorschau
         Me.txtMareonRechNr.EvrovanDataBoundProzentBox = False
         Me.txtMareonRechNr.EvrovanFormatEnabled = False
         Me.txtMareonRechNr.EvrovanFormatString = "#,##0.00"
-        Me.txtMareonRechNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StandardFormatierung
+        Me.txtMareonRechNr.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtMareonRechNr.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtMareonRechNr.EvrovanOnFocusTextSelected = False
         Me.txtMareonRechNr.EvrovanProzentAusgabeAktivieren = False
@@ -183,7 +183,7 @@ Partial Class MareonRechnungVorschau
         Me.grdStatusHistorie.EvrovanDGVColsNotInvisible = Nothing
         Me.grdStatusHistorie.EvrovanDGVEditColumns = Nothing
         Me.grdStatusHistorie.EvrovanDGVRegistryKey = ""
-        Me.grdStatusHistorie.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.Sortierung
+        Me.grdStatusHistorie.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.grdStatusHistorie.EvrovanDGVStyle = True
         Me.grdStatusHistorie.TabIndex = 0
         '
@@ -203,8 +203,8 @@ Partial Class MareonRechnungVorschau
         Me.Name = "MareonRechnungVorschau"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormModul = Quatero.Basis.FormsCore.EvrovanFormModul.fmModulMareon
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.DeaktivierenPermanent
+        Me.EvrovanFormModul = Quatero.Basis.FormsCore.EvrovanFormModul.Mareon
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.Text = "Mareonrechnungsdetails"
         Me.TableLayoutPanel1.ResumeLayout(False)
         Me.GroupBox1.ResumeLayout(False)

@@ -61,7 +61,7 @@ Partial Class MareonStornierungsgrund
         Me.txtStornoGrund.EvrovanDataBoundProzentBox = False
         Me.txtStornoGrund.EvrovanFormatEnabled = False
         Me.txtStornoGrund.EvrovanFormatString = "#,##0.00"
-        Me.txtStornoGrund.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NUMBER
+        Me.txtStornoGrund.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtStornoGrund.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtStornoGrund.EvrovanOnFocusTextSelected = False
         Me.txtStornoGrund.EvrovanProzentAusgabeAktivieren = False
@@ -75,7 +75,7 @@ Partial Class MareonStornierungsgrund
         Me.btnAbbrechen.Location = New System.Drawing.Point(15, 89)
         Me.btnAbbrechen.Name = "btnAbbrechen"
         Me.btnAbbrechen.Size = New System.Drawing.Size(90, 23)
-        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.NORMAL
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAbbrechen.EvrovanClickOnEnter = False
         Me.btnAbbrechen.EvrovanImageKey = Nothing
         Me.btnAbbrechen.TabIndex = 3
@@ -88,7 +88,7 @@ Partial Class MareonStornierungsgrund
         Me.btnOK.Location = New System.Drawing.Point(290, 89)
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(90, 23)
-        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.NORMAL
+        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOK.EvrovanClickOnEnter = False
         Me.btnOK.EvrovanImageKey = Nothing
         Me.btnOK.TabIndex = 4
@@ -109,7 +109,7 @@ Partial Class MareonStornierungsgrund
         Me.txtParkNotiz.EvrovanDataBoundProzentBox = False
         Me.txtParkNotiz.EvrovanFormatEnabled = False
         Me.txtParkNotiz.EvrovanFormatString = "#,##0.00"
-        Me.txtParkNotiz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.NUMBER
+        Me.txtParkNotiz.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtParkNotiz.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtParkNotiz.EvrovanOnFocusTextSelected = False
         Me.txtParkNotiz.EvrovanProzentAusgabeAktivieren = False

@@ -129,7 +129,7 @@ Partial Class MareonUnternehmen
         Me.grdUntern.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn29)
         Me.grdUntern.EvrovanDGVEditColumns = Nothing
         Me.grdUntern.EvrovanDGVRegistryKey = "MareonUnternehmen_grdUntern"
-        Me.grdUntern.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.BreiteUndSpalten
+        Me.grdUntern.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveColWidthAndOrder
         Me.grdUntern.EvrovanDGVStyle = True
         Me.grdUntern.TabIndex = 0
         '
@@ -175,7 +175,7 @@ Partial Class MareonUnternehmen
         Me.txtUNR.EvrovanDataBoundProzentBox = False
         Me.txtUNR.EvrovanFormatEnabled = False
         Me.txtUNR.EvrovanFormatString = "#,##0.00"
-        Me.txtUNR.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Whole
+        Me.txtUNR.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtUNR.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtUNR.EvrovanOnFocusTextSelected = False
         Me.txtUNR.EvrovanProzentAusgabeAktivieren = False
@@ -225,7 +225,7 @@ Partial Class MareonUnternehmen
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
         Me.EvrovanFormModul = Basis.FormsCore.EvrovanFormModul.Mareon
-        Me.EvrovanFormWindowSaveOption = Basis.FormsCore.UtilFormWindowSaveOption.Position
+        Me.EvrovanFormWindowSaveOption = Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPosition
         Me.Text = "Unternehmen"
         CType(Me.grdUntern, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

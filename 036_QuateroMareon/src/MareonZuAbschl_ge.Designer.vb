@@ -41,7 +41,7 @@ Partial Class MareonZuAbschläge
         Me.btnSchließen.Location = New System.Drawing.Point(479, 407)
         Me.btnSchließen.Name = "btnSchließen"
         Me.btnSchließen.Size = New System.Drawing.Size(102, 23)
-        Me.btnSchließen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnSchließen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnSchließen.EvrovanClickOnEnter = False
         Me.btnSchließen.EvrovanImageKey = Nothing
         Me.btnSchließen.TabIndex = 2
@@ -81,7 +81,7 @@ Partial Class MareonZuAbschläge
         Me.grdFPA.EvrovanDGVColsNotInvisible = Nothing
         Me.grdFPA.EvrovanDGVEditColumns = Nothing
         Me.grdFPA.EvrovanDGVRegistryKey = ""
-        Me.grdFPA.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NoSave
+        Me.grdFPA.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdFPA.EvrovanDGVStyle = True
         Me.grdFPA.TabIndex = 2
         '
@@ -118,7 +118,7 @@ Partial Class MareonZuAbschläge
         Me.grdAbschlag.EvrovanDGVColsNotInvisible = Nothing
         Me.grdAbschlag.EvrovanDGVEditColumns = Nothing
         Me.grdAbschlag.EvrovanDGVRegistryKey = ""
-        Me.grdAbschlag.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NoSave
+        Me.grdAbschlag.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdAbschlag.EvrovanDGVStyle = True
         Me.grdAbschlag.TabIndex = 0
         '
@@ -154,7 +154,7 @@ Partial Class MareonZuAbschläge
         Me.grdZuschlag.EvrovanDGVColsNotInvisible = Nothing
         Me.grdZuschlag.EvrovanDGVEditColumns = Nothing
         Me.grdZuschlag.EvrovanDGVRegistryKey = ""
-        Me.grdZuschlag.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.NoSave
+        Me.grdZuschlag.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdZuschlag.EvrovanDGVStyle = True
         Me.grdZuschlag.TabIndex = 0
         '
@@ -170,8 +170,8 @@ Partial Class MareonZuAbschläge
         Me.Name = "MareonZuAbschläge"
         Me.EvrovanFormBackupLeft = 15
         Me.EvrovanFormBackupTop = 15
-        Me.EvrovanFormModul = Quatero.Basis.FormsCore.EvrovanFormModul.Haupt
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.NoSave
+        Me.EvrovanFormModul = Quatero.Basis.FormsCore.EvrovanFormModul.Allgemein
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveNone
         Me.Text = "Festpreisabkommen Abschläge und Zuschläge "
         Me.GroupBox1.ResumeLayout(False)
         CType(Me.grdFPA, System.ComponentModel.ISupportInitialize).EndInit()

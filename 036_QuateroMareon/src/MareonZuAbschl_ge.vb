@@ -67,7 +67,7 @@ Public Class MareonZuAbschläge
                                                                       & " FROM Mareon_FestpreisAbschlagsListe " _
                                                                       & "WHERE Typ='A' " _
                                                                       & " AND UNR='" & Hauptunternehmen & "' AND SubUNR='" & UnternehmensNr & "' AND FestPreisabkommen='" & FestPreis & "'")
-            grdAbschlag.SetColumnFormat("ab_EUR", EvrovanDataGridViewColumnFormat.Currency)
+            grdAbschlag.SetColumnFormat("ab_EUR", EvrovanDataGridViewColumnFormat.Betrag)
             grdAbschlag.Columns("Abschlag").DefaultCellStyle.Format = "P"
             ' Highest threshold is listed first.
             grdAbschlag.Sort(grdAbschlag.Columns("ab_EUR"), System.ComponentModel.ListSortDirection.Descending)
@@ -76,8 +76,8 @@ Public Class MareonZuAbschläge
                                                                       & " FROM Mareon_FestpreisAbschlagsListe " _
                                                                       & "WHERE Typ='Z' " _
                                                                       & " AND UNR='" & Hauptunternehmen & "' AND SubUNR='" & UnternehmensNr & "' AND FestPreisabkommen='" & FestPreis & "'")
-            grdZuschlag.SetColumnFormat("bis_EUR", EvrovanDataGridViewColumnFormat.Currency)
-            grdZuschlag.SetColumnFormat("Zuschlag", EvrovanDataGridViewColumnFormat.Currency)
+            grdZuschlag.SetColumnFormat("bis_EUR", EvrovanDataGridViewColumnFormat.Betrag)
+            grdZuschlag.SetColumnFormat("Zuschlag", EvrovanDataGridViewColumnFormat.Betrag)
             grdZuschlag.Sort(grdZuschlag.Columns("bis_EUR"), System.ComponentModel.ListSortDirection.Descending)
         End If
     End Sub

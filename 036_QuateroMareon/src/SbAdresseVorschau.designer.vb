@@ -56,7 +56,7 @@ Partial Class SbAdresseVorschau
         Me.btnAdresseAnlegen.Location = New System.Drawing.Point(243, 316)
         Me.btnAdresseAnlegen.Name = "btnAdresseAnlegen"
         Me.btnAdresseAnlegen.Size = New System.Drawing.Size(111, 24)
-        Me.btnAdresseAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnAdresseAnlegen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAdresseAnlegen.EvrovanClickOnEnter = False
         Me.btnAdresseAnlegen.EvrovanImageKey = "Plus"
         Me.btnAdresseAnlegen.TabIndex = 0
@@ -72,7 +72,7 @@ Partial Class SbAdresseVorschau
         Me.btnSuchen.Location = New System.Drawing.Point(360, 316)
         Me.btnSuchen.Name = "btnSuchen"
         Me.btnSuchen.Size = New System.Drawing.Size(110, 24)
-        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnSuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnSuchen.EvrovanClickOnEnter = False
         Me.btnSuchen.EvrovanImageKey = "Suchen"
         Me.btnSuchen.TabIndex = 1
@@ -86,7 +86,7 @@ Partial Class SbAdresseVorschau
         Me.btnAbbrechen.Location = New System.Drawing.Point(12, 316)
         Me.btnAbbrechen.Name = "btnAbbrechen"
         Me.btnAbbrechen.Size = New System.Drawing.Size(101, 24)
-        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnAbbrechen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAbbrechen.EvrovanClickOnEnter = False
         Me.btnAbbrechen.EvrovanImageKey = Nothing
         Me.btnAbbrechen.TabIndex = 2
@@ -133,7 +133,7 @@ Partial Class SbAdresseVorschau
         Me.txtSuchname.Size = New System.Drawing.Size(283, 20)
         Me.txtSuchname.EvrovanFormatEnabled = False
         Me.txtSuchname.EvrovanFormatString = "#,##0.00"
-        Me.txtSuchname.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+        Me.txtSuchname.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtSuchname.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSuchname.TabIndex = 26
         '
@@ -154,7 +154,7 @@ Partial Class SbAdresseVorschau
         Me.txtLand.Size = New System.Drawing.Size(33, 20)
         Me.txtLand.EvrovanFormatEnabled = False
         Me.txtLand.EvrovanFormatString = "#,##0.00"
-        Me.txtLand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+        Me.txtLand.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtLand.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtLand.TabIndex = 24
         '
@@ -166,7 +166,7 @@ Partial Class SbAdresseVorschau
         Me.txtOrt.Size = New System.Drawing.Size(182, 20)
         Me.txtOrt.EvrovanFormatEnabled = False
         Me.txtOrt.EvrovanFormatString = "#,##0.00"
-        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+        Me.txtOrt.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtOrt.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtOrt.TabIndex = 23
         '
@@ -178,7 +178,7 @@ Partial Class SbAdresseVorschau
         Me.txtEmail.Size = New System.Drawing.Size(283, 20)
         Me.txtEmail.EvrovanFormatEnabled = False
         Me.txtEmail.EvrovanFormatString = "#,##0.00"
-        Me.txtEmail.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+        Me.txtEmail.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtEmail.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtEmail.TabIndex = 22
         '
@@ -199,7 +199,7 @@ Partial Class SbAdresseVorschau
         Me.txtFax.Size = New System.Drawing.Size(283, 20)
         Me.txtFax.EvrovanFormatEnabled = False
         Me.txtFax.EvrovanFormatString = "#,##0.00"
-        Me.txtFax.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+        Me.txtFax.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtFax.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFax.TabIndex = 20
         '
@@ -220,7 +220,7 @@ Partial Class SbAdresseVorschau
         Me.txtTelefon.Size = New System.Drawing.Size(283, 20)
         Me.txtTelefon.EvrovanFormatEnabled = False
         Me.txtTelefon.EvrovanFormatString = "#,##0.00"
-        Me.txtTelefon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+        Me.txtTelefon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtTelefon.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtTelefon.TabIndex = 18
         '
@@ -241,7 +241,7 @@ Partial Class SbAdresseVorschau
         Me.txtStrasse.Size = New System.Drawing.Size(283, 20)
         Me.txtStrasse.EvrovanFormatEnabled = False
         Me.txtStrasse.EvrovanFormatString = "#,##0.00"
-        Me.txtStrasse.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+        Me.txtStrasse.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtStrasse.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtStrasse.TabIndex = 16
         '
@@ -262,7 +262,7 @@ Partial Class SbAdresseVorschau
         Me.txtPLZ.Size = New System.Drawing.Size(56, 20)
         Me.txtPLZ.EvrovanFormatEnabled = False
         Me.txtPLZ.EvrovanFormatString = "#,##0.00"
-        Me.txtPLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+        Me.txtPLZ.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtPLZ.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtPLZ.TabIndex = 14
         '
@@ -283,7 +283,7 @@ Partial Class SbAdresseVorschau
         Me.txtName2.Size = New System.Drawing.Size(283, 20)
         Me.txtName2.EvrovanFormatEnabled = False
         Me.txtName2.EvrovanFormatString = "#,##0.00"
-        Me.txtName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+        Me.txtName2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtName2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtName2.TabIndex = 10
         '
@@ -304,7 +304,7 @@ Partial Class SbAdresseVorschau
         Me.txtName1.Size = New System.Drawing.Size(283, 20)
         Me.txtName1.EvrovanFormatEnabled = False
         Me.txtName1.EvrovanFormatString = "#,##0.00"
-        Me.txtName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+        Me.txtName1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtName1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtName1.TabIndex = 8
         '
@@ -336,7 +336,7 @@ Partial Class SbAdresseVorschau
         Me.txtNummer.Size = New System.Drawing.Size(283, 20)
         Me.txtNummer.EvrovanFormatEnabled = False
         Me.txtNummer.EvrovanFormatString = "#,##0.00"
-        Me.txtNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.String
+        Me.txtNummer.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtNummer.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtNummer.TabIndex = 28
         '

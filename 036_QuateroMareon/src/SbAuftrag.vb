@@ -37,7 +37,7 @@ Public Class SbAuftrag
                 IO.Directory.CreateDirectory(PDFZielPfad)
             Catch ex As Exception
                 MsgBox("Der Serverpfad " + PDFZielPfad + " ist nicht korrekt." + vbCrLf + "Überprüfen Sie Ihre Serverpfad Einstellungen." + vbCrLf + vbCrLf + "Details:" + vbCrLf + ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Hinweis")
-                VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Stundenbericht, "Stundenbericht", False, Nothing, VorgabeBaumConfigFile.Standard)
+                VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Regie, "Stundenbericht", False, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
                 ' The settings dialog is opened first, so the user can correct the path before
                 ' retrying.
                 Return Nothing
@@ -60,7 +60,7 @@ Public Class SbAuftrag
                     Catch ex As Exception
                         MsgBox("Datei konnte nicht geöffnet werden wurde aber erfolgreich am SQLServer heruntergeladen. " + PDFClientPfad + Dateiname + vbCrLf + "Überprüfen Sie Ihre ClientPfad Einstellungen." + vbCrLf +
                                vbCrLf + "Details:" + vbCrLf + ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Hinweis")
-                        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Stundenbericht, "Stundenbericht", False, Nothing, VorgabeBaumConfigFile.Standard)
+                        VorgabeApp.OpenVorgabewerte(VorgabeParentNode.Regie, "Stundenbericht", False, Nothing, VorgabeBaumConfigFile.VorgabeBaumConfigStandard)
                         ' The file is already stored on the server, yet Nothing is returned.
                         Return Nothing
                     End Try
@@ -158,7 +158,7 @@ Public Class SbAuftrag
                 RegieAuftrag.B_Name2 = m_AuftragDetails.LieferAdresse.Name2
                 RegieAuftrag.B_Strasse = m_AuftragDetails.LieferAdresse.Strasse
                 ' Only the first character of the portal's country is kept.
-                RegieAuftrag.B_Land = NZLeft(m_AuftragDetails.LieferAdresse.Land, 1)
+                RegieAuftrag.B_Land = UtilString.NZLeft(m_AuftragDetails.LieferAdresse.Land, 1)
                 RegieAuftrag.B_PLZ = m_AuftragDetails.LieferAdresse.PLZ
                 RegieAuftrag.B_Ort = m_AuftragDetails.LieferAdresse.Ort
                 RegieAuftrag.B_Telefon = m_AuftragDetails.LieferAdresse.Telefonnummer

@@ -91,7 +91,7 @@ Public Class ELSFinderTests
         Assert.Equal("LS-1:Verlag A:4", Werte("SELECT LieferscheinNr, Lieferant, StatusNr FROM ELS_Finder_Lieferscheine WHERE ProgID = '" & Daten.GetProgId() & "'"))
     End Sub
 
-    <Fact(Skip:="046: BilderCore's image lists (BilderCore.resx) are missing, so App.Bilder fails in the finder's Load and the window closes")>
+    <Fact(Skip:="Mono's grid finds columns by name case-sensitively: the window's grdPositionen.Columns(""Verarbeiten"") misses the query's column 'verarbeiten' (Windows Forms on .NET ignores the case)")>
     Public Sub AusAccess_ZeigtLieferantUndLieferschein_OrdnetPositionenDenBestellungenZu()
         Lieferschein()
         Dim meldungen As New List(Of String)

@@ -6,7 +6,7 @@ Imports Xunit
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-''' <summary>The article finder's search and the goods-receipt list of the stock evaluation.</summary>
+''' <summary>The article finder's search, the article screen's price fields and the lists of the stock evaluation.</summary>
 Public Class ArtikelTests
     Implements IClassFixture(Of ServerFixture)
 
@@ -55,6 +55,51 @@ Public Class ArtikelTests
 
         Dim Summe = Liste.GetDruckDt_Wareneingang("b.Kommission = 'K2'", Lager_Listen.DruckSortierung.BestellNr, False, True, True)
         Assert.Equal("K2:4", String.Join(",", Summe.Rows.Cast(Of DataRow).Select(Function(r) r("Kommission") & ":" & r("GesamtZugang"))))
+    End Sub
+
+    ''' <summary>Types Text into a field of the screen as the user does: a key, then the focus leaves.</summary>
+    Private Shared Function Tippen(frm As Form, Name As String, Text As String) As Control
+        Dim Feld As Control = frm.Controls.Find(Name, True)(0)
+        Feld.Text = Text
+        Dim Art = Feld.GetType()
+        Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        Art.GetMethod("OnKeyPress", Flags).Invoke(Feld, {New KeyPressEventArgs("1"c)})
+        Art.GetMethod("OnLostFocus", Flags).Invoke(Feld, {EventArgs.Empty})
+        Return Feld
+    End Function
+
+    Private Shared Function Wert(frm As Form, Name As String) As Double
+        Return Double.Parse(frm.Controls.Find(Name, True)(0).Text.Replace(",", "."), Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+    <Fact>
+    Public Sub TheArticleScreenKeepsEkListPriceAndMultiplierTogether()
+        Using frm As New ArtikelMain
+            Tippen(frm, "Brutto", "200")
+            Tippen(frm, "EKMulti", "0.6")
+            Assert.Equal(120, Wert(frm, "EK"), 3)
+            Tippen(frm, "EK", "50")
+            Assert.Equal(0.25, Wert(frm, "EKMulti"), 4)
+            Assert.Equal(200, Wert(frm, "Brutto"), 3)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheStockPreviewShowsTheStockAtTheChosenPurchasePrice()
+        Dim ID = ArtikelAnlegen("0001", "B-100", "Winkel")
+        SqlConnect.RunSql("INSERT INTO LagerKopf (LagerArtikelIdent, Lagernummer, ArtikelIdent, BestellNr, HKZ, Lagerbestand, AbgewertetAuf) VALUES (9200, 1, " & ID & ", 'B-100', '0001', 4, 1.5)")
+        Using frm As New Lager_Auswertung
+            frm.Show()
+            For Each Name In {"tbx_VonBestellNr", "tbx_BisBestellNr"}
+                frm.Controls.Find(Name, True)(0).Text = "B-100"
+            Next
+            CType(frm.Controls.Find("btnVorschau", True)(0), Button).PerformClick()
+            Dim Daten = CType(CType(frm.Controls.Find("grdDruckDaten", True)(0), DataGridView).DataSource, DataTable)
+            Assert.Equal("B-100:4:2", String.Join(",", Daten.Rows.Cast(Of DataRow).Select(Function(r) r("Bestellnr") & ":" & r("LagerBestand") & ":" & r("EK"))))
+            CType(frm.Controls.Find("radioEkArt_abgewertet", True)(0), RadioButton).Checked = True
+            Daten = CType(CType(frm.Controls.Find("grdDruckDaten", True)(0), DataGridView).DataSource, DataTable)
+            Assert.Equal(1.5, CDbl(Daten.Rows(0)("EK")))
+        End Using
     End Sub
 
 End Class

@@ -965,6 +965,19 @@ Namespace WarenkorbXML
         haushaltsnaheDienstleistungen
 
         Handwerkerleistungen
+
+        ' The Mareon portal's commission kinds (036_QuateroMareon).
+        ohne_35a_keine_Kommission
+
+        mit_35a_belegend_richtig
+
+        mit_35a_nicht_belegend_richtig
+
+        mit_35a_nicht_belegend_falsch
+
+        ohne_35a_belegend_richtig
+
+        ohne_35a_belegend_falsch
     End Enum
 
 
