@@ -51,9 +51,14 @@ Public Class Engine
 
     ' The catalog views that the code asks (sysobjects, sys.objects, sys.tables, sys.databases,
     ' INFORMATION_SCHEMA.TABLES/COLUMNS), over SQLite's own catalog; "sys." is read as "sys_".
+    ' The stand-in shows no connection's locks or open transactions to another, so the lock and
+    ' transaction views (sys.dm_tran_locks, sys.dm_tran_active_transactions, sys.partitions) are empty.
     Private Const SystemViews = "CREATE TEMP VIEW sysobjects AS SELECT name, rowid AS id, CASE type WHEN 'table' THEN 'U' ELSE 'V' END AS type, CASE type WHEN 'table' THEN 'U' ELSE 'V' END AS xtype FROM sqlite_master WHERE type IN ('table', 'view') AND name NOT LIKE '\_\_%' ESCAPE '\' UNION ALL SELECT name, 100000 + rowid, 'P', 'P' FROM __procs;" &
         "CREATE TEMP VIEW sys_objects AS SELECT name, id AS object_id, type FROM sysobjects;" &
         "CREATE TEMP VIEW sys_tables AS SELECT name, id AS object_id FROM sysobjects WHERE type = 'U';" &
+        "CREATE TEMP VIEW sys_dm_tran_locks AS SELECT NULL AS request_owner_id, NULL AS resource_type, NULL AS resource_associated_entity_id WHERE 0;" &
+        "CREATE TEMP VIEW sys_dm_tran_active_transactions AS SELECT NULL AS transaction_id, NULL AS name WHERE 0;" &
+        "CREATE TEMP VIEW sys_partitions AS SELECT NULL AS hobt_id, NULL AS object_id WHERE 0;" &
         "CREATE TEMP VIEW sys_databases AS SELECT 'master' AS name, 1 AS database_id UNION ALL SELECT @db, 5;" &
         "CREATE TEMP VIEW INFORMATION_SCHEMA_TABLES AS SELECT @db AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, name AS TABLE_NAME, CASE type WHEN 'U' THEN 'BASE TABLE' ELSE 'VIEW' END AS TABLE_TYPE FROM sysobjects WHERE type IN ('U', 'V');" &
         "CREATE TEMP VIEW INFORMATION_SCHEMA_COLUMNS AS SELECT @db AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, t.TABLE_NAME, c.name AS COLUMN_NAME, c.cid + 1 AS ORDINAL_POSITION, c.dflt_value AS COLUMN_DEFAULT, CASE c.""notnull"" WHEN 0 THEN 'YES' ELSE 'NO' END AS IS_NULLABLE, lower(c.type) AS DATA_TYPE FROM INFORMATION_SCHEMA_TABLES t JOIN pragma_table_info(t.TABLE_NAME) c"
