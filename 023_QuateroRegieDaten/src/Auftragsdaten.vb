@@ -554,7 +554,7 @@ Public Class Auftragsdaten
         sqlUpdate.AddFeldWithValue("KalkulationsMulti", Me.KalkulationsMulti)
         sqlUpdate.AddFeldWithValue("Art", UtilInt.NZ(Me.Art))
         sqlUpdate.AddFeldWithValue("SkontoZiel", Me.SkontoZiel)
-        sqlUpdate.AddFeldWithValue("ZahlungZiel ", Me.ZahlungZiel)
+        sqlUpdate.AddFeldWithValue("ZahlungZiel", Me.ZahlungZiel)
         sqlUpdate.AddFeldWithValue("Abgeschlossen", UtilBool.NZ(Me.Abgeschlossen))
         sqlUpdate.AddFeldWithValue("Kopieren", UtilBool.NZ(Me.Kopieren))
         sqlUpdate.AddFeldWithValue("Bezahlt", UtilBool.NZ(Me.Bezahlt))

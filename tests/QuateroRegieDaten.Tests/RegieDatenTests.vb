@@ -1,0 +1,45 @@
+Imports Quatero.Basis.Datenbank
+Imports Quatero.RegieDaten
+Imports Xunit
+
+''' <summary>
+''' A work order as the online order view (097 AuftragFuerWebService) keeps it: read by
+''' RegieAuftrag.KopfLesen, changed, written by KopfSchreiben and read back. The work done belongs
+''' to the order's current appointment (KT_ABA_Termin), which the first read creates.
+''' </summary>
+<Collection("Datenbank")>
+Public Class RegieDatenTests
+
+    <Fact>
+    Public Sub EinArbeitsauftragWirdGeschriebenUndWiederGelesen()
+        Dim cmd = SqlConnect.CreateSqlCommand()
+        cmd.CommandText = "INSERT INTO KleinteilKopf (Nummer, Art, AktuelleTerminNr, KundenNummer, Gruppe, Name1, Beschreibung) VALUES ('A-7001', 5, '01', 4711, 1, 'Maier', 'alt')"
+        cmd.ExecuteNonQuery()
+
+        Dim ra As New RegieAuftrag("A-7001")
+        Assert.True(ra.KopfLesen())
+        Assert.Equal("alt", ra.Auftrag.Beschreibung)
+        ra.Auftrag.Beschreibung = "Heizung entlüften"
+        ra.Auftrag.DurchgeführteArbeiten = "Ventile getauscht"
+        ra.Auftrag.ABA_Status = "erledigt"
+        ra.KopfSchreiben()
+
+        Dim wieder As New RegieAuftrag("A-7001")
+        Assert.True(wieder.KopfLesen())
+        Assert.Equal({"Heizung entlüften", "Ventile getauscht", "erledigt"},
+                     {wieder.Auftrag.Beschreibung, wieder.Auftrag.DurchgeführteArbeiten, wieder.Auftrag.ABA_Status})
+        Assert.Equal("Ventile getauscht", wieder.ABATerminDaten.DurchgeführteArbeiten)
+        Assert.Equal({4711, 1}, {wieder.AdresseRechnung.KundenNummer, CInt(wieder.AdresseRechnung.Gruppe)})
+        Assert.Equal("Maier", wieder.AdresseRechnung.Name1)
+        ' Writing keeps one head and one appointment: both are updated, not added again.
+        Assert.Equal(1, CInt(SqlConnect.GetOneValue("SELECT COUNT(*) FROM KleinteilKopf WHERE Nummer = 'A-7001'")))
+        Assert.Equal(1, CInt(SqlConnect.GetOneValue("SELECT COUNT(*) FROM KT_ABA_Termin WHERE Nummer = 'A-7001'")))
+    End Sub
+
+End Class
+
+''' <summary>One SQL Server stand-in for all test classes.</summary>
+<CollectionDefinition("Datenbank")>
+Public Class DatenbankCollection
+    Implements ICollectionFixture(Of ServerFixture)
+End Class
