@@ -68,7 +68,7 @@ Partial Class KontoüberwKontoBewSplitt
         Me.txtRechNr4.EvrovanDataBoundProzentBox = False
         Me.txtRechNr4.EvrovanFormatEnabled = False
         Me.txtRechNr4.EvrovanFormatString = "#,##0.00"
-        Me.txtRechNr4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EuroShowText
+        Me.txtRechNr4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRechNr4.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRechNr4.EvrovanOnFocusTextSelected = False
         Me.txtRechNr4.EvrovanProzentAusgabeAktivieren = False
@@ -85,7 +85,7 @@ Partial Class KontoüberwKontoBewSplitt
         Me.txtRechNr3.EvrovanDataBoundProzentBox = False
         Me.txtRechNr3.EvrovanFormatEnabled = False
         Me.txtRechNr3.EvrovanFormatString = "#,##0.00"
-        Me.txtRechNr3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EuroShowText
+        Me.txtRechNr3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRechNr3.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRechNr3.EvrovanOnFocusTextSelected = False
         Me.txtRechNr3.EvrovanProzentAusgabeAktivieren = False
@@ -102,7 +102,7 @@ Partial Class KontoüberwKontoBewSplitt
         Me.txtRechNr2.EvrovanDataBoundProzentBox = False
         Me.txtRechNr2.EvrovanFormatEnabled = False
         Me.txtRechNr2.EvrovanFormatString = "#,##0.00"
-        Me.txtRechNr2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EuroShowText
+        Me.txtRechNr2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRechNr2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRechNr2.EvrovanOnFocusTextSelected = False
         Me.txtRechNr2.EvrovanProzentAusgabeAktivieren = False
@@ -119,7 +119,7 @@ Partial Class KontoüberwKontoBewSplitt
         Me.txtRechNr1.EvrovanDataBoundProzentBox = False
         Me.txtRechNr1.EvrovanFormatEnabled = False
         Me.txtRechNr1.EvrovanFormatString = "#,##0.00"
-        Me.txtRechNr1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EuroShowText
+        Me.txtRechNr1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRechNr1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRechNr1.EvrovanOnFocusTextSelected = False
         Me.txtRechNr1.EvrovanProzentAusgabeAktivieren = False
@@ -135,7 +135,7 @@ Partial Class KontoüberwKontoBewSplitt
         Me.txtBetrag4.EvrovanDataBoundProzentBox = False
         Me.txtBetrag4.EvrovanFormatEnabled = True
         Me.txtBetrag4.EvrovanFormatString = "#,##0.00"
-        Me.txtBetrag4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EuroShowText
+        Me.txtBetrag4.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBetrag4.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetrag4.EvrovanOnFocusTextSelected = False
         Me.txtBetrag4.EvrovanProzentAusgabeAktivieren = False
@@ -151,7 +151,7 @@ Partial Class KontoüberwKontoBewSplitt
         Me.txtBetrag3.EvrovanDataBoundProzentBox = False
         Me.txtBetrag3.EvrovanFormatEnabled = True
         Me.txtBetrag3.EvrovanFormatString = "#,##0.00"
-        Me.txtBetrag3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EuroShowText
+        Me.txtBetrag3.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBetrag3.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetrag3.EvrovanOnFocusTextSelected = False
         Me.txtBetrag3.EvrovanProzentAusgabeAktivieren = False
@@ -167,7 +167,7 @@ Partial Class KontoüberwKontoBewSplitt
         Me.txtBetrag2.EvrovanDataBoundProzentBox = False
         Me.txtBetrag2.EvrovanFormatEnabled = True
         Me.txtBetrag2.EvrovanFormatString = "#,##0.00"
-        Me.txtBetrag2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EuroShowText
+        Me.txtBetrag2.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBetrag2.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetrag2.EvrovanOnFocusTextSelected = False
         Me.txtBetrag2.EvrovanProzentAusgabeAktivieren = False
@@ -183,7 +183,7 @@ Partial Class KontoüberwKontoBewSplitt
         Me.txtBetrag1.EvrovanDataBoundProzentBox = False
         Me.txtBetrag1.EvrovanFormatEnabled = True
         Me.txtBetrag1.EvrovanFormatString = "#,##0.00"
-        Me.txtBetrag1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EuroShowText
+        Me.txtBetrag1.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBetrag1.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetrag1.EvrovanOnFocusTextSelected = False
         Me.txtBetrag1.EvrovanProzentAusgabeAktivieren = False
@@ -197,7 +197,7 @@ Partial Class KontoüberwKontoBewSplitt
         Me.btnAufteilen.Location = New System.Drawing.Point(187, 142)
         Me.btnAufteilen.Name = "btnAufteilen"
         Me.btnAufteilen.Size = New System.Drawing.Size(105, 32)
-        Me.btnAufteilen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnAufteilen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAufteilen.EvrovanClickOnEnter = False
         Me.btnAufteilen.EvrovanImageKey = Nothing
         Me.btnAufteilen.TabIndex = 4
@@ -214,7 +214,7 @@ Partial Class KontoüberwKontoBewSplitt
         Me.txtRestBetrag.EvrovanDataBoundProzentBox = False
         Me.txtRestBetrag.EvrovanFormatEnabled = True
         Me.txtRestBetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtRestBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EuroShowText
+        Me.txtRestBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtRestBetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtRestBetrag.EvrovanOnFocusTextSelected = False
         Me.txtRestBetrag.EvrovanProzentAusgabeAktivieren = False

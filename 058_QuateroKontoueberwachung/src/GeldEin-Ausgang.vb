@@ -56,7 +56,7 @@ Public Class KontoüberwKontoBewSplitt
 
     Private Sub btnD1_Click(sender As Object, e As EventArgs) Handles btnD4.Click, btnD3.Click, btnD2.Click, btnD1.Click
         Dim Rechnung As Debitoren.Debitor
-        Rechnung = Debitoren.Debitor.Suchen("", Debitoren.Allgemein.DebiRechArt.Rechnung)
+        Rechnung = Debitoren.Debitor.Suchen("", Debitoren.Allgemein.DebiRechArt.Offen)
         If Not Rechnung Is Nothing Then
             ' Rows are chosen by control Name, so renaming a button breaks its row mapping.
             Select Case DirectCast(sender, Button).Name
@@ -83,7 +83,7 @@ Public Class KontoüberwKontoBewSplitt
 
     Private Sub btnK1_Click(sender As Object, e As EventArgs) Handles btnK4.Click, btnK3.Click, btnK2.Click, btnK1.Click
         Dim Rechnung As Kreditoren.Kreditor
-        Rechnung = Kreditoren.Kreditor.Suchen("", Kreditoren.Allgemein.KrediRechArt.Rechnung)
+        Rechnung = Kreditoren.Kreditor.Suchen("", Kreditoren.Allgemein.KrediRechArt.offen)
         If Not Rechnung Is Nothing Then
             Select Case DirectCast(sender, Button).Name
                 Case "btnK1"

@@ -340,7 +340,7 @@ Public Class KontoBeleg
                 Me.Auszahlung, _
                 UtilString.NZ(Me.RechNr))
 
-        ProgLog.Anlegen(ProgLog.EvrovanModul.Kontoüberwachung, Text, ProgLog.Wichtigkeit.Mittel)
+        ProgLog.Anlegen(ProgLog.EvrovanModul.Kassenbuch, Text, ProgLog.Wichtigkeit.kritisch)
     End Sub
 
 

@@ -82,6 +82,7 @@ Public Class KontoProfil
   End Sub
 
   Public Sub New(ByVal Id As Integer)
+    m_ID = Id
   End Sub
 
 

@@ -62,7 +62,7 @@ Partial Class KontoüberwAnfangbest
         Me.txtBetrag.EvrovanDataBoundProzentBox = False
         Me.txtBetrag.EvrovanFormatEnabled = True
         Me.txtBetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.EvrovanFormatBetrag
+        Me.txtBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetrag.EvrovanOnFocusTextSelected = False
         Me.txtBetrag.EvrovanProzentAusgabeAktivieren = False
@@ -75,7 +75,7 @@ Partial Class KontoüberwAnfangbest
         Me.btnOK.Location = New System.Drawing.Point(258, 114)
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(75, 23)
-        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.EvrovanButtonStandart
+        Me.btnOK.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOK.EvrovanClickOnEnter = False
         Me.btnOK.EvrovanImageKey = Nothing
         Me.btnOK.TabIndex = 1

@@ -188,7 +188,7 @@ Partial Public Class KontoüberwKontoBew
     Private Sub DateiAuswählen()
 
         ' Without a stored folder the dialog starts at c:\.
-        Dim InitialDirectory As String = GetSetting(RegistrySection.KontoueberwKontoBew, "KontoBew_InitDirectory", "c:\")
+        Dim InitialDirectory As String = RegistryStr.GetSetting(RegistrySection.KontoueberwKontoBew, "KontoBew_InitDirectory", "c:\")
 
         Dim OPD As New OpenFileDialog
         OPD.InitialDirectory = InitialDirectory
@@ -202,7 +202,7 @@ Partial Public Class KontoüberwKontoBew
                 InitialDirectory = IO.Path.GetDirectoryName(OPD.FileName)
                 ' The folder is saved before the file is read, so it is remembered even when
                 ' reading fails below.
-                SaveSetting(RegistrySection.KontoueberwKontoBew, "KontoBew_InitDirectory", InitialDirectory)
+                RegistryStr.SaveSetting(RegistrySection.KontoueberwKontoBew, "KontoBew_InitDirectory", InitialDirectory)
 
                 'Längere Texte mit "\r\n" (VbcrLf) sind ggf. als Komentar in der CSV drin und werden nicht erkannt:
                 Dim FileZeilen As String = IO.File.ReadAllText(OPD.FileName, System.Text.Encoding.Default)

@@ -87,7 +87,7 @@ Partial Public Class KontoüberwKontoBew
             lblGrdVorschauLeer.Visible = False
             grdVorschau.DataSource = dataTable
             ' Only Betrag gets currency formatting, and the currency code stays in its own column.
-            grdVorschau.SetColumnFormat("Betrag", EvrovanDataGridViewColumnFormat.Waehrung)
+            grdVorschau.SetColumnFormat("Betrag", EvrovanDataGridViewColumnFormat.Betrag)
         End If
     End Sub
 

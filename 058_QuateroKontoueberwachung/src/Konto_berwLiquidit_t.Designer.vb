@@ -69,7 +69,7 @@ Partial Class KontoüberwLiquidität
         Me.txtKrediRech.EvrovanDataBoundProzentBox = False
         Me.txtKrediRech.EvrovanFormatEnabled = True
         Me.txtKrediRech.EvrovanFormatString = "#,##0.00"
-        Me.txtKrediRech.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Parameter
+        Me.txtKrediRech.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtKrediRech.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtKrediRech.EvrovanOnFocusTextSelected = False
         Me.txtKrediRech.EvrovanProzentAusgabeAktivieren = False
@@ -87,7 +87,7 @@ Partial Class KontoüberwLiquidität
         Me.txtKrediGs.EvrovanDataBoundProzentBox = False
         Me.txtKrediGs.EvrovanFormatEnabled = True
         Me.txtKrediGs.EvrovanFormatString = "#,##0.00"
-        Me.txtKrediGs.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Parameter
+        Me.txtKrediGs.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtKrediGs.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtKrediGs.EvrovanOnFocusTextSelected = False
         Me.txtKrediGs.EvrovanProzentAusgabeAktivieren = False
@@ -106,7 +106,7 @@ Partial Class KontoüberwLiquidität
         Me.txtDebiGs.EvrovanDataBoundProzentBox = False
         Me.txtDebiGs.EvrovanFormatEnabled = True
         Me.txtDebiGs.EvrovanFormatString = "#,##0.00"
-        Me.txtDebiGs.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Parameter
+        Me.txtDebiGs.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtDebiGs.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtDebiGs.EvrovanOnFocusTextSelected = False
         Me.txtDebiGs.EvrovanProzentAusgabeAktivieren = False
@@ -125,7 +125,7 @@ Partial Class KontoüberwLiquidität
         Me.txtDebiRech.EvrovanDataBoundProzentBox = False
         Me.txtDebiRech.EvrovanFormatEnabled = True
         Me.txtDebiRech.EvrovanFormatString = "#,##0.00"
-        Me.txtDebiRech.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Parameter
+        Me.txtDebiRech.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtDebiRech.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtDebiRech.EvrovanOnFocusTextSelected = False
         Me.txtDebiRech.EvrovanProzentAusgabeAktivieren = False
@@ -163,7 +163,7 @@ Partial Class KontoüberwLiquidität
         Me.txtKontobestände.EvrovanDataBoundProzentBox = False
         Me.txtKontobestände.EvrovanFormatEnabled = True
         Me.txtKontobestände.EvrovanFormatString = "#,##0.00"
-        Me.txtKontobestände.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Parameter
+        Me.txtKontobestände.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtKontobestände.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtKontobestände.EvrovanOnFocusTextSelected = False
         Me.txtKontobestände.EvrovanProzentAusgabeAktivieren = False
@@ -190,7 +190,7 @@ Partial Class KontoüberwLiquidität
         Me.txtKassenbestande.EvrovanDataBoundProzentBox = False
         Me.txtKassenbestande.EvrovanFormatEnabled = True
         Me.txtKassenbestande.EvrovanFormatString = "#,##0.00"
-        Me.txtKassenbestande.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Parameter
+        Me.txtKassenbestande.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtKassenbestande.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtKassenbestande.EvrovanOnFocusTextSelected = False
         Me.txtKassenbestande.EvrovanProzentAusgabeAktivieren = False
@@ -226,7 +226,7 @@ Partial Class KontoüberwLiquidität
         Me.txtLiquidität.EvrovanDataBoundProzentBox = False
         Me.txtLiquidität.EvrovanFormatEnabled = True
         Me.txtLiquidität.EvrovanFormatString = "#,##0.00"
-        Me.txtLiquidität.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Parameter
+        Me.txtLiquidität.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.StringValue
         Me.txtLiquidität.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtLiquidität.EvrovanOnFocusTextSelected = False
         Me.txtLiquidität.EvrovanProzentAusgabeAktivieren = False

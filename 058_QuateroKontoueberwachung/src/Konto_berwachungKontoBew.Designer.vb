@@ -277,7 +277,7 @@ Partial Class KontoüberwKontoBew
         Me.grdImport.EvrovanDGVDefaultColumns.Add(EvrovanDataGridViewDefaultColumn14)
         Me.grdImport.EvrovanDGVEditColumns = Nothing
         Me.grdImport.EvrovanDGVRegistryKey = "KontoüberwBew_grdImport"
-        Me.grdImport.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.PositionNone
+        Me.grdImport.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveAll
         Me.grdImport.TabIndex = 0
         '
         'TabEinstellungen
@@ -303,7 +303,7 @@ Partial Class KontoüberwKontoBew
         Me.btnSpeichern.Location = New System.Drawing.Point(284, 8)
         Me.btnSpeichern.Name = "btnSpeichern"
         Me.btnSpeichern.Size = New System.Drawing.Size(109, 24)
-        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnSpeichern.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnSpeichern.EvrovanClickOnEnter = False
         Me.btnSpeichern.EvrovanImageKey = "Speichern"
         Me.btnSpeichern.TabIndex = 5
@@ -317,7 +317,7 @@ Partial Class KontoüberwKontoBew
         Me.btnLöschen.Location = New System.Drawing.Point(252, 8)
         Me.btnLöschen.Name = "btnLöschen"
         Me.btnLöschen.Size = New System.Drawing.Size(26, 24)
-        Me.btnLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnLöschen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnLöschen.EvrovanClickOnEnter = False
         Me.btnLöschen.EvrovanImageKey = "Minus"
         Me.btnLöschen.TabIndex = 4
@@ -330,7 +330,7 @@ Partial Class KontoüberwKontoBew
         Me.btnNeu.Location = New System.Drawing.Point(221, 8)
         Me.btnNeu.Name = "btnNeu"
         Me.btnNeu.Size = New System.Drawing.Size(26, 24)
-        Me.btnNeu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Small
+        Me.btnNeu.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.KleinerButton
         Me.btnNeu.EvrovanClickOnEnter = False
         Me.btnNeu.EvrovanImageKey = "Plus"
         Me.btnNeu.TabIndex = 3
@@ -474,7 +474,7 @@ Partial Class KontoüberwKontoBew
         Me.txtVZ4Bis.EvrovanDataBoundProzentBox = False
         Me.txtVZ4Bis.EvrovanFormatEnabled = False
         Me.txtVZ4Bis.EvrovanFormatString = "#,##0.00"
-        Me.txtVZ4Bis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtVZ4Bis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVZ4Bis.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVZ4Bis.EvrovanOnFocusTextSelected = False
         Me.txtVZ4Bis.EvrovanProzentAusgabeAktivieren = False
@@ -501,7 +501,7 @@ Partial Class KontoüberwKontoBew
         Me.txtVZ4Von.EvrovanDataBoundProzentBox = False
         Me.txtVZ4Von.EvrovanFormatEnabled = False
         Me.txtVZ4Von.EvrovanFormatString = "#,##0.00"
-        Me.txtVZ4Von.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtVZ4Von.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVZ4Von.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVZ4Von.EvrovanOnFocusTextSelected = False
         Me.txtVZ4Von.EvrovanProzentAusgabeAktivieren = False
@@ -537,7 +537,7 @@ Partial Class KontoüberwKontoBew
         Me.txtVZ6Bis.EvrovanDataBoundProzentBox = False
         Me.txtVZ6Bis.EvrovanFormatEnabled = False
         Me.txtVZ6Bis.EvrovanFormatString = "#,##0.00"
-        Me.txtVZ6Bis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtVZ6Bis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVZ6Bis.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVZ6Bis.EvrovanOnFocusTextSelected = False
         Me.txtVZ6Bis.EvrovanProzentAusgabeAktivieren = False
@@ -564,7 +564,7 @@ Partial Class KontoüberwKontoBew
         Me.txtVZ6Von.EvrovanDataBoundProzentBox = False
         Me.txtVZ6Von.EvrovanFormatEnabled = False
         Me.txtVZ6Von.EvrovanFormatString = "#,##0.00"
-        Me.txtVZ6Von.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtVZ6Von.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVZ6Von.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVZ6Von.EvrovanOnFocusTextSelected = False
         Me.txtVZ6Von.EvrovanProzentAusgabeAktivieren = False
@@ -600,7 +600,7 @@ Partial Class KontoüberwKontoBew
         Me.txtVZ5Bis.EvrovanDataBoundProzentBox = False
         Me.txtVZ5Bis.EvrovanFormatEnabled = False
         Me.txtVZ5Bis.EvrovanFormatString = "#,##0.00"
-        Me.txtVZ5Bis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtVZ5Bis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVZ5Bis.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVZ5Bis.EvrovanOnFocusTextSelected = False
         Me.txtVZ5Bis.EvrovanProzentAusgabeAktivieren = False
@@ -627,7 +627,7 @@ Partial Class KontoüberwKontoBew
         Me.txtVZ5Von.EvrovanDataBoundProzentBox = False
         Me.txtVZ5Von.EvrovanFormatEnabled = False
         Me.txtVZ5Von.EvrovanFormatString = "#,##0.00"
-        Me.txtVZ5Von.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtVZ5Von.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVZ5Von.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVZ5Von.EvrovanOnFocusTextSelected = False
         Me.txtVZ5Von.EvrovanProzentAusgabeAktivieren = False
@@ -663,7 +663,7 @@ Partial Class KontoüberwKontoBew
         Me.txtVZ3Bis.EvrovanDataBoundProzentBox = False
         Me.txtVZ3Bis.EvrovanFormatEnabled = False
         Me.txtVZ3Bis.EvrovanFormatString = "#,##0.00"
-        Me.txtVZ3Bis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtVZ3Bis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVZ3Bis.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVZ3Bis.EvrovanOnFocusTextSelected = False
         Me.txtVZ3Bis.EvrovanProzentAusgabeAktivieren = False
@@ -690,7 +690,7 @@ Partial Class KontoüberwKontoBew
         Me.txtVZ3Von.EvrovanDataBoundProzentBox = False
         Me.txtVZ3Von.EvrovanFormatEnabled = False
         Me.txtVZ3Von.EvrovanFormatString = "#,##0.00"
-        Me.txtVZ3Von.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtVZ3Von.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVZ3Von.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVZ3Von.EvrovanOnFocusTextSelected = False
         Me.txtVZ3Von.EvrovanProzentAusgabeAktivieren = False
@@ -723,9 +723,10 @@ Partial Class KontoüberwKontoBew
         Me.grdVorzeichenNummern.AllowUserToResizeRows = False
         Me.grdVorzeichenNummern.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.grdVorzeichenNummern.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.grdVorzeichenNummern.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.grdVorzeichenNummern.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colID, Me.colProfilID, Me.colVorzeichen, Me.colNummer})
+        ' Set after the columns: Mono's grid sizes the new-row line while columns are still being added.
+        Me.grdVorzeichenNummern.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.grdVorzeichenNummern.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
         Me.grdVorzeichenNummern.Location = New System.Drawing.Point(622, 76)
         Me.grdVorzeichenNummern.Name = "grdVorzeichenNummern"
@@ -736,7 +737,7 @@ Partial Class KontoüberwKontoBew
         Me.grdVorzeichenNummern.EvrovanDGVColsNotInvisible = Nothing
         Me.grdVorzeichenNummern.EvrovanDGVEditColumns = Nothing
         Me.grdVorzeichenNummern.EvrovanDGVRegistryKey = ""
-        Me.grdVorzeichenNummern.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdVorzeichenNummern.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdVorzeichenNummern.EvrovanDGVStyle = True
         Me.grdVorzeichenNummern.TabIndex = 81
         Me.grdVorzeichenNummern.Tag = "VorzeichenNachNummern"
@@ -806,7 +807,7 @@ Partial Class KontoüberwKontoBew
         Me.txtFormatBetrag.EvrovanDataBoundProzentBox = False
         Me.txtFormatBetrag.EvrovanFormatEnabled = False
         Me.txtFormatBetrag.EvrovanFormatString = "#,##0.00"
-        Me.txtFormatBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtFormatBetrag.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFormatBetrag.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFormatBetrag.EvrovanOnFocusTextSelected = False
         Me.txtFormatBetrag.EvrovanProzentAusgabeAktivieren = False
@@ -836,7 +837,7 @@ Partial Class KontoüberwKontoBew
         Me.txtFormatDatum.EvrovanDataBoundProzentBox = False
         Me.txtFormatDatum.EvrovanFormatEnabled = False
         Me.txtFormatDatum.EvrovanFormatString = "#,##0.00"
-        Me.txtFormatDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtFormatDatum.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtFormatDatum.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtFormatDatum.EvrovanOnFocusTextSelected = False
         Me.txtFormatDatum.EvrovanProzentAusgabeAktivieren = False
@@ -954,7 +955,7 @@ Partial Class KontoüberwKontoBew
         Me.txtHabenBis.EvrovanDataBoundProzentBox = False
         Me.txtHabenBis.EvrovanFormatEnabled = False
         Me.txtHabenBis.EvrovanFormatString = "#,##0.00"
-        Me.txtHabenBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtHabenBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtHabenBis.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtHabenBis.EvrovanOnFocusTextSelected = False
         Me.txtHabenBis.EvrovanProzentAusgabeAktivieren = False
@@ -981,7 +982,7 @@ Partial Class KontoüberwKontoBew
         Me.txtHabenVon.EvrovanDataBoundProzentBox = False
         Me.txtHabenVon.EvrovanFormatEnabled = False
         Me.txtHabenVon.EvrovanFormatString = "#,##0.00"
-        Me.txtHabenVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtHabenVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtHabenVon.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtHabenVon.EvrovanOnFocusTextSelected = False
         Me.txtHabenVon.EvrovanProzentAusgabeAktivieren = False
@@ -998,7 +999,7 @@ Partial Class KontoüberwKontoBew
         Me.txtSollBis.EvrovanDataBoundProzentBox = False
         Me.txtSollBis.EvrovanFormatEnabled = False
         Me.txtSollBis.EvrovanFormatString = "#,##0.00"
-        Me.txtSollBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtSollBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSollBis.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSollBis.EvrovanOnFocusTextSelected = False
         Me.txtSollBis.EvrovanProzentAusgabeAktivieren = False
@@ -1025,7 +1026,7 @@ Partial Class KontoüberwKontoBew
         Me.txtSollVon.EvrovanDataBoundProzentBox = False
         Me.txtSollVon.EvrovanFormatEnabled = False
         Me.txtSollVon.EvrovanFormatString = "#,##0.00"
-        Me.txtSollVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtSollVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtSollVon.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtSollVon.EvrovanOnFocusTextSelected = False
         Me.txtSollVon.EvrovanProzentAusgabeAktivieren = False
@@ -1042,7 +1043,7 @@ Partial Class KontoüberwKontoBew
         Me.txtVorzeichenBis.EvrovanDataBoundProzentBox = False
         Me.txtVorzeichenBis.EvrovanFormatEnabled = False
         Me.txtVorzeichenBis.EvrovanFormatString = "#,##0.00"
-        Me.txtVorzeichenBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtVorzeichenBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVorzeichenBis.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVorzeichenBis.EvrovanOnFocusTextSelected = False
         Me.txtVorzeichenBis.EvrovanProzentAusgabeAktivieren = False
@@ -1069,7 +1070,7 @@ Partial Class KontoüberwKontoBew
         Me.txtVorzeichenVon.EvrovanDataBoundProzentBox = False
         Me.txtVorzeichenVon.EvrovanFormatEnabled = False
         Me.txtVorzeichenVon.EvrovanFormatString = "#,##0.00"
-        Me.txtVorzeichenVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtVorzeichenVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVorzeichenVon.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVorzeichenVon.EvrovanOnFocusTextSelected = False
         Me.txtVorzeichenVon.EvrovanProzentAusgabeAktivieren = False
@@ -1086,7 +1087,7 @@ Partial Class KontoüberwKontoBew
         Me.txtBuchdatumBis.EvrovanDataBoundProzentBox = False
         Me.txtBuchdatumBis.EvrovanFormatEnabled = False
         Me.txtBuchdatumBis.EvrovanFormatString = "#,##0.00"
-        Me.txtBuchdatumBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtBuchdatumBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBuchdatumBis.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBuchdatumBis.EvrovanOnFocusTextSelected = False
         Me.txtBuchdatumBis.EvrovanProzentAusgabeAktivieren = False
@@ -1113,7 +1114,7 @@ Partial Class KontoüberwKontoBew
         Me.txtBuchdatumVon.EvrovanDataBoundProzentBox = False
         Me.txtBuchdatumVon.EvrovanFormatEnabled = False
         Me.txtBuchdatumVon.EvrovanFormatString = "#,##0.00"
-        Me.txtBuchdatumVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtBuchdatumVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBuchdatumVon.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBuchdatumVon.EvrovanOnFocusTextSelected = False
         Me.txtBuchdatumVon.EvrovanProzentAusgabeAktivieren = False
@@ -1130,7 +1131,7 @@ Partial Class KontoüberwKontoBew
         Me.txtVZ2Bis.EvrovanDataBoundProzentBox = False
         Me.txtVZ2Bis.EvrovanFormatEnabled = False
         Me.txtVZ2Bis.EvrovanFormatString = "#,##0.00"
-        Me.txtVZ2Bis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtVZ2Bis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVZ2Bis.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVZ2Bis.EvrovanOnFocusTextSelected = False
         Me.txtVZ2Bis.EvrovanProzentAusgabeAktivieren = False
@@ -1157,7 +1158,7 @@ Partial Class KontoüberwKontoBew
         Me.txtVZ2Von.EvrovanDataBoundProzentBox = False
         Me.txtVZ2Von.EvrovanFormatEnabled = False
         Me.txtVZ2Von.EvrovanFormatString = "#,##0.00"
-        Me.txtVZ2Von.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtVZ2Von.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVZ2Von.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVZ2Von.EvrovanOnFocusTextSelected = False
         Me.txtVZ2Von.EvrovanProzentAusgabeAktivieren = False
@@ -1174,7 +1175,7 @@ Partial Class KontoüberwKontoBew
         Me.txtVZ1Bis.EvrovanDataBoundProzentBox = False
         Me.txtVZ1Bis.EvrovanFormatEnabled = False
         Me.txtVZ1Bis.EvrovanFormatString = "#,##0.00"
-        Me.txtVZ1Bis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtVZ1Bis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVZ1Bis.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVZ1Bis.EvrovanOnFocusTextSelected = False
         Me.txtVZ1Bis.EvrovanProzentAusgabeAktivieren = False
@@ -1201,7 +1202,7 @@ Partial Class KontoüberwKontoBew
         Me.txtVZ1Von.EvrovanDataBoundProzentBox = False
         Me.txtVZ1Von.EvrovanFormatEnabled = False
         Me.txtVZ1Von.EvrovanFormatString = "#,##0.00"
-        Me.txtVZ1Von.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtVZ1Von.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtVZ1Von.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtVZ1Von.EvrovanOnFocusTextSelected = False
         Me.txtVZ1Von.EvrovanProzentAusgabeAktivieren = False
@@ -1218,7 +1219,7 @@ Partial Class KontoüberwKontoBew
         Me.txtWährBis.EvrovanDataBoundProzentBox = False
         Me.txtWährBis.EvrovanFormatEnabled = False
         Me.txtWährBis.EvrovanFormatString = "#,##0.00"
-        Me.txtWährBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtWährBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtWährBis.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtWährBis.EvrovanOnFocusTextSelected = False
         Me.txtWährBis.EvrovanProzentAusgabeAktivieren = False
@@ -1245,7 +1246,7 @@ Partial Class KontoüberwKontoBew
         Me.txtWährVon.EvrovanDataBoundProzentBox = False
         Me.txtWährVon.EvrovanFormatEnabled = False
         Me.txtWährVon.EvrovanFormatString = "#,##0.00"
-        Me.txtWährVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtWährVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtWährVon.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtWährVon.EvrovanOnFocusTextSelected = False
         Me.txtWährVon.EvrovanProzentAusgabeAktivieren = False
@@ -1262,7 +1263,7 @@ Partial Class KontoüberwKontoBew
         Me.txtBetragBis.EvrovanDataBoundProzentBox = False
         Me.txtBetragBis.EvrovanFormatEnabled = False
         Me.txtBetragBis.EvrovanFormatString = "#,##0.00"
-        Me.txtBetragBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtBetragBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBetragBis.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetragBis.EvrovanOnFocusTextSelected = False
         Me.txtBetragBis.EvrovanProzentAusgabeAktivieren = False
@@ -1289,7 +1290,7 @@ Partial Class KontoüberwKontoBew
         Me.txtBetragVon.EvrovanDataBoundProzentBox = False
         Me.txtBetragVon.EvrovanFormatEnabled = False
         Me.txtBetragVon.EvrovanFormatString = "#,##0.00"
-        Me.txtBetragVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtBetragVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtBetragVon.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtBetragVon.EvrovanOnFocusTextSelected = False
         Me.txtBetragVon.EvrovanProzentAusgabeAktivieren = False
@@ -1306,7 +1307,7 @@ Partial Class KontoüberwKontoBew
         Me.txtAbsEmpfBis.EvrovanDataBoundProzentBox = False
         Me.txtAbsEmpfBis.EvrovanFormatEnabled = False
         Me.txtAbsEmpfBis.EvrovanFormatString = "#,##0.00"
-        Me.txtAbsEmpfBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtAbsEmpfBis.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtAbsEmpfBis.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAbsEmpfBis.EvrovanOnFocusTextSelected = False
         Me.txtAbsEmpfBis.EvrovanProzentAusgabeAktivieren = False
@@ -1369,7 +1370,7 @@ Partial Class KontoüberwKontoBew
         Me.txtAbsEmpfVon.EvrovanDataBoundProzentBox = False
         Me.txtAbsEmpfVon.EvrovanFormatEnabled = False
         Me.txtAbsEmpfVon.EvrovanFormatString = "#,##0.00"
-        Me.txtAbsEmpfVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtAbsEmpfVon.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtAbsEmpfVon.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtAbsEmpfVon.EvrovanOnFocusTextSelected = False
         Me.txtAbsEmpfVon.EvrovanProzentAusgabeAktivieren = False
@@ -1396,7 +1397,7 @@ Partial Class KontoüberwKontoBew
         Me.btnDateiVorschau.Location = New System.Drawing.Point(688, 279)
         Me.btnDateiVorschau.Name = "btnDateiVorschau"
         Me.btnDateiVorschau.Size = New System.Drawing.Size(110, 24)
-        Me.btnDateiVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnDateiVorschau.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnDateiVorschau.EvrovanClickOnEnter = False
         Me.btnDateiVorschau.EvrovanImageKey = "Speichern"
         Me.btnDateiVorschau.TabIndex = 43
@@ -1467,7 +1468,7 @@ Partial Class KontoüberwKontoBew
         Me.grdVorschau.EvrovanDGVColsNotInvisible = Nothing
         Me.grdVorschau.EvrovanDGVEditColumns = Nothing
         Me.grdVorschau.EvrovanDGVRegistryKey = ""
-        Me.grdVorschau.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.None
+        Me.grdVorschau.EvrovanDGVSaveOption = Quatero.Controls.EvrovanDataGridViewSaveOption.SaveNone
         Me.grdVorschau.EvrovanDGVStyle = True
         Me.grdVorschau.TabIndex = 38
         '
@@ -1526,7 +1527,7 @@ Partial Class KontoüberwKontoBew
         Me.txtProfilname.EvrovanDataBoundProzentBox = False
         Me.txtProfilname.EvrovanFormatEnabled = False
         Me.txtProfilname.EvrovanFormatString = "#,##0.00"
-        Me.txtProfilname.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.Decimal
+        Me.txtProfilname.EvrovanFormatValueTyp = Quatero.Controls.EvrovanTextBox.EvrovanFormatValueType.DoubleValue
         Me.txtProfilname.EvrovanOnFocusCursorOnTextEnd = False
         Me.txtProfilname.EvrovanOnFocusTextSelected = False
         Me.txtProfilname.EvrovanProzentAusgabeAktivieren = False
@@ -1749,7 +1750,7 @@ Partial Class KontoüberwKontoBew
         Me.btnOPZuordnen.Location = New System.Drawing.Point(432, 506)
         Me.btnOPZuordnen.Name = "btnOPZuordnen"
         Me.btnOPZuordnen.Size = New System.Drawing.Size(105, 37)
-        Me.btnOPZuordnen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnOPZuordnen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOPZuordnen.EvrovanClickOnEnter = False
         Me.btnOPZuordnen.EvrovanImageKey = Nothing
         Me.btnOPZuordnen.TabIndex = 1
@@ -1764,7 +1765,7 @@ Partial Class KontoüberwKontoBew
         Me.btnOPBuchen.Location = New System.Drawing.Point(543, 506)
         Me.btnOPBuchen.Name = "btnOPBuchen"
         Me.btnOPBuchen.Size = New System.Drawing.Size(105, 37)
-        Me.btnOPBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnOPBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnOPBuchen.EvrovanClickOnEnter = False
         Me.btnOPBuchen.EvrovanImageKey = Nothing
         Me.btnOPBuchen.TabIndex = 2
@@ -1779,7 +1780,7 @@ Partial Class KontoüberwKontoBew
         Me.btnKassenbuchBuchen.Location = New System.Drawing.Point(654, 506)
         Me.btnKassenbuchBuchen.Name = "btnKassenbuchBuchen"
         Me.btnKassenbuchBuchen.Size = New System.Drawing.Size(105, 37)
-        Me.btnKassenbuchBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnKassenbuchBuchen.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnKassenbuchBuchen.EvrovanClickOnEnter = False
         Me.btnKassenbuchBuchen.EvrovanImageKey = Nothing
         Me.btnKassenbuchBuchen.TabIndex = 3
@@ -1794,7 +1795,7 @@ Partial Class KontoüberwKontoBew
         Me.btnNeueDatei.Location = New System.Drawing.Point(321, 506)
         Me.btnNeueDatei.Name = "btnNeueDatei"
         Me.btnNeueDatei.Size = New System.Drawing.Size(105, 37)
-        Me.btnNeueDatei.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnNeueDatei.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnNeueDatei.EvrovanClickOnEnter = False
         Me.btnNeueDatei.EvrovanImageKey = Nothing
         Me.btnNeueDatei.TabIndex = 4
@@ -1809,7 +1810,7 @@ Partial Class KontoüberwKontoBew
         Me.btnAnzeigeZurück.Location = New System.Drawing.Point(765, 506)
         Me.btnAnzeigeZurück.Name = "btnAnzeigeZurück"
         Me.btnAnzeigeZurück.Size = New System.Drawing.Size(105, 37)
-        Me.btnAnzeigeZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnAnzeigeZurück.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnAnzeigeZurück.EvrovanClickOnEnter = False
         Me.btnAnzeigeZurück.EvrovanImageKey = Nothing
         Me.btnAnzeigeZurück.TabIndex = 5
@@ -1861,7 +1862,7 @@ Partial Class KontoüberwKontoBew
         Me.btnExcel.Location = New System.Drawing.Point(12, 506)
         Me.btnExcel.Name = "btnExcel"
         Me.btnExcel.Size = New System.Drawing.Size(105, 37)
-        Me.btnExcel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Normal
+        Me.btnExcel.EvrovanButtonSize = Quatero.Controls.EvrovanButton.EvrovanButtonSizeOption.Standard
         Me.btnExcel.EvrovanClickOnEnter = False
         Me.btnExcel.EvrovanImageKey = "Excel"
         Me.btnExcel.TabIndex = 10

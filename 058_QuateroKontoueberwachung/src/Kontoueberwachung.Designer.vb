@@ -153,8 +153,8 @@ Partial Class Kontoüberw
         Me.EvrovanFormBackupLeft = CType(15, Short)
         Me.EvrovanFormBackupTop = CType(15, Short)
         Me.EvrovanFormHilfeAktiviert = True
-        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Kontoüberwachung
-        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.PositionUndGroesse
+        Me.EvrovanFormHilfeKontext = Quatero.Basis.FormsCore.EvrovanHilfeKontextIDs.Start
+        Me.EvrovanFormWindowSaveOption = Quatero.Basis.FormsCore.UtilFormWindowSaveOption.SaveWindowPositionAndWindowSize
         Me.Text = "Kontoüberwachung"
         Me.Menue.ResumeLayout(False)
         Me.Menue.PerformLayout()

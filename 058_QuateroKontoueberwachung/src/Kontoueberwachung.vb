@@ -41,7 +41,7 @@ Partial Public Class Kontoüberw
 
     Private Sub Kontoüberw_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
-        Quatero.Basis.App.CloseForms(Quatero.Basis.FormsCore.EvrovanFormModul.Finanzplanung)
+        Quatero.Basis.App.CloseForms(Quatero.Basis.FormsCore.EvrovanFormModul.Kontoueberwachung)
         ' Clearing the reference makes the next Create build a fresh window instead of returning
         ' the closed one.
         s_Kontoüberw = Nothing
