@@ -601,10 +601,15 @@ Partial Public Class tblArtikel_LieferantBestellungen
             Me.columnVorgangNr.AllowDBNull = false
             Me.columnVorgangNr.Unique = true
             Me.columnVerkehrsNrAusAdresse.AllowDBNull = false
+            Me.columnVerkehrsNrAusAdresse.DefaultValue = false
             Me.columnBezahlt.AllowDBNull = false
+            Me.columnBezahlt.DefaultValue = false
             Me.columnBezahlen.AllowDBNull = false
+            Me.columnBezahlen.DefaultValue = false
             Me.columnFiBuGebucht.AllowDBNull = false
+            Me.columnFiBuGebucht.DefaultValue = false
             Me.columnVVABestellungen.AllowDBNull = false
+            Me.columnVVABestellungen.DefaultValue = false
         End Sub
         
         Public Function NewArtikel_LieferantBestellungenRow() As Artikel_LieferantBestellungenRow

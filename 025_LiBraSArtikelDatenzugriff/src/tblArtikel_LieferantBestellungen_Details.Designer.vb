@@ -638,6 +638,7 @@ Partial Public Class tblArtikel_LieferantBestellungen_Details
             Me.columnLfdNr.AllowDBNull = false
             Me.columnArtikelident.AllowDBNull = false
             Me.columnTmpGeändert.AllowDBNull = false
+            Me.columnTmpGeändert.DefaultValue = false
             Me.columnMWSTSatz.AllowDBNull = false
         End Sub
         

@@ -3,9 +3,8 @@ Imports LiBraS.Artikel.Bestellung
 Imports Xunit
 
 ''' <summary>The print options of an order, read from the settings once the printer hands its connection.</summary>
+<Collection("LiBraS")>
 Public Class DruckOptionenTests
-    Implements IClassFixture(Of LibrasFixture)
-
     Public Sub New(db As LibrasFixture)
     End Sub
 

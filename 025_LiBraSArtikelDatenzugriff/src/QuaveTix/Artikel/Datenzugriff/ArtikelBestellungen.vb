@@ -141,7 +141,7 @@ Public Class ArtikelBestellungen
 
 
     Shared Function BestelleArtikel(ByVal Artikelident As Integer, ByVal LieferantNr As Integer, ByVal BestellMenge As Double _
-                      , ByVal Result_BestVorgangNr As Integer, ByVal Result_BestLfdNr As Integer, Optional ByVal Abholername As String = "", Optional ByVal Verlagsauslieferung As Boolean = False, Optional ByVal Vormerken As Boolean = False _
+                      , ByRef Result_BestVorgangNr As Integer, ByRef Result_BestLfdNr As Integer, Optional ByVal Abholername As String = "", Optional ByVal Verlagsauslieferung As Boolean = False, Optional ByVal Vormerken As Boolean = False _
                       , Optional ByVal SofortanfrageErzeugen As Boolean = False, Optional ByVal intAdressat As Integer = 0, Optional ByVal intVersandweg As Integer = 0 _
                       , Optional ByVal ParentBestellVorgang As Integer = 0, Optional ByVal ParentBestellLfdNr As Integer = 0 _
                       , Optional ByVal LieferantVorgabenÜbernehmen As Boolean = False, Optional PartieExemplar As Integer = 0, Optional ByVal MAKürzel As String = "")
@@ -170,6 +170,7 @@ Public Class ArtikelBestellungen
             Result_BestLfdNr = neueLaufendeNummerBei_Artikel_LieferantBestellungen_Details
 
         End If
+        Result_BestVorgangNr = rwKopf.VorgangNr
 
         'Neuen Dateinzeiger einrichten und MWSTSatz kopieren
         '*************************************************************************
@@ -228,7 +229,8 @@ Public Class ArtikelBestellungen
             rwdetail.Abteilung = 0
 
             Using rsDetail As New tblArtikel_LieferantBestellungen_DetailsTableAdapters.Artikel_LieferantBestellungen_DetailsTableAdapter
-                rwdetail.LfdNr = rsDetail.MaxLfdNr(rwdetail.VorgangNr) + 1
+                rwdetail.LfdNr = rsDetail.MaxLfdNr(rwdetail.VorgangNr).GetValueOrDefault + 1
+                Result_BestLfdNr = rwdetail.LfdNr
                 ltDetail.AddArtikel_LieferantBestellungen_DetailsRow(rwdetail)
                 rsDetail.Update(ltDetail)
             End Using
@@ -267,7 +269,7 @@ L0:
     ''' otherwise for that line only; the delete runs even when no insert follows.
     ''' </summary>
     Shared Sub CopyArtikelBundleInfoToBestVorgang(ByVal Artikelident As Integer, ByVal VorgangNr As Integer, ByVal LfdNr As Integer)
-        Dim Cmd As New SqlClient.SqlCommand
+        Dim Cmd As SqlClient.SqlCommand = Quatero.Basis.Datenbank.SqlConnect.CreateSqlCommand
         Cmd.CommandText = "DELETE FROM Artikel_LieferantBestellungen_Details_Bundles WHERE VorgangNr=" & VorgangNr & " AND (0=" & LfdNr & " OR LfdNr=" & LfdNr & ")"
         Cmd.ExecuteNonQuery()
         ' LfdNr 0 copies bundles for every detail line of the Vorgang, taking Rabatt from each
