@@ -24,6 +24,7 @@ Public Class ProgrammTests
 
     Public Sub New(server As ServerFixture)
         Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
+        RegistryStr.RegistryFirma = "SqlServerTest" ' the fixture's company; an earlier test left "Evrovan" set
         Dim connect = RegistryStr.GetSetting(RegistrySection.Pfade, "ODBC_Connect")
         RegistryStr.RegistryFirma = "Evrovan"
         ConnectVorher = RegistryStr.GetSetting(RegistrySection.Pfade, "ODBC_Connect")
