@@ -6047,3 +6047,1211 @@ CREATE TABLE [dbo].[KassenbuchKreditoren] (
     [Mandant] INT NOT NULL, [BelegNr] INT NOT NULL, [KontoNr] INT NOT NULL, [BuchungsJahr] INT NOT NULL, [BuchungsMonat] INT NOT NULL,
     [LieferantNr] INT NOT NULL, [RechNr] NVARCHAR(20) NOT NULL)
 GO
+
+-- System_Hauptmenü (094 HauptmenüVerwaltung): the main menu's module buttons per profile (the
+-- computer's HauptmenüProfilID), read by MainFormProg's module bar and the Hauptmenü window;
+-- profile 1 holds the modules that ModulAufrufe.OpenModul opens.
+IF OBJECT_ID(N'dbo.System_Hauptmenü') IS NULL
+CREATE TABLE [dbo].[System_Hauptmenü] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProfilID] INT NOT NULL DEFAULT (1),
+    [ButtonKey] NVARCHAR(50) NULL, [ButtonText] NVARCHAR(100) NULL, [ButtonImageKey] NVARCHAR(100) NULL,
+    [Position] INT NULL, [Umbruch] BIT NOT NULL DEFAULT (0), [Visible] BIT NOT NULL DEFAULT (1),
+    [VisibleEinstellungen] BIT NOT NULL DEFAULT (1), [NeuesFenster] BIT NOT NULL DEFAULT (0))
+GO
+IF NOT EXISTS (SELECT ID FROM System_Hauptmenü)
+INSERT INTO System_Hauptmenü (ProfilID, ButtonKey, ButtonText, ButtonImageKey, Position) VALUES
+    (1, N'Adressen', N'Adressen', N'Adressen', 1), (1, N'Personal', N'Personal', N'Personal', 2),
+    (1, N'Terminplaner', N'Terminplaner', N'Terminplaner', 3), (1, N'Onlineaufträge', N'Onlineaufträge', N'Onlineaufträge', 4),
+    (1, N'Kundendienst', N'Kundendienst', N'Kundendienst', 5), (1, N'Auftragsannahme', N'Auftragsannahme', N'AuftragsannahmeMännchen', 6),
+    (1, N'Kreditoren', N'Kreditoren', N'Kreditoren', 7), (1, N'Bugliste', N'Bugliste', N'Logeintrag', 8)
+GO
+
+-- 101 scheduler (tpConnect.GetWochenTermine/GetMonatsTermine): the appointments of the days
+-- @VonDatum to @BisDatum, in the columns of TP_GetTagestermine.
+CREATE PROCEDURE [dbo].[TP_GetWochentermine] @TypId int, @TerminArt int, @VonDatum datetime, @BisDatum datetime
+AS
+BEGIN
+    SELECT t.ProjektID, t.LfdNr, t.Beschreibung, t.Anfang, t.Ende, k.KundenNr, a.SuchName, a.Name1, a.Name2,
+        a.Straße AS Strasse, a.Ort, a.Telefon, b.RessourceID, r.VorgangNr_Regie AS VorgangNr, p.Farbe, t.SerienID AS SerienId,
+        t.ProjektNr, p.Bezeichnung AS TerminartBeschreibung, CAST(NULL AS nvarchar(20)) AS AbANummer,
+        CAST(NULL AS nvarchar(20)) AS WatNummer, t.Sachbearbeiter, t.Zuständiger,
+        CASE WHEN ISNULL(CAST(t.OutlookID AS nvarchar(255)), '') <> '' THEN 1 ELSE 0 END AS OutlookVerknuepft,
+        CASE WHEN ISNULL(CAST(b.EventID AS nvarchar(255)), '') <> '' THEN 1 ELSE 0 END AS GoogleVerknuepft,
+        CASE WHEN EXISTS (SELECT 1 FROM pm_TeilaufgabenMeldungen m WHERE m.ProjektID = t.ProjektID AND m.LfdNr = t.LfdNr) THEN 1 ELSE 0 END AS ErinnerungVorhanden
+    FROM pm_ProjektTeilaufgaben t
+        INNER JOIN pm_RessourcenBelegung b ON b.ProjektID = t.ProjektID AND b.TeilaufgabeNr = t.LfdNr
+        INNER JOIN pm_Objekte o ON o.RessourceID = b.RessourceID
+        LEFT JOIN pm_Projekte p ON p.ProjektID = t.ProjektID
+        LEFT JOIN pm_TeilaufgabenKundenVerknüpfung k ON k.VorgangNr = t.ProjektID AND k.ProjektLfdNr = t.LfdNr
+        LEFT JOIN Adressen a ON a.Nummer = k.KundenNr AND a.Gruppe = 1
+        LEFT JOIN pm_Termin_Regie_Verknüpfung r ON r.ProjektID = t.ProjektID AND r.LfdNr = t.LfdNr
+    WHERE t.Anfang < DATEADD(day, 1, @BisDatum) AND t.Ende >= @VonDatum
+        AND (@TypId = 0 OR o.TypID = @TypId)
+        AND (@TerminArt = 0 OR t.ProjektID = @TerminArt OR EXISTS (SELECT 1 FROM pm_Projekte x WHERE x.ProjektID = @TerminArt AND x.Bezeichnung = 'Alle'))
+    ORDER BY t.Anfang
+END
+GO
+CREATE PROCEDURE [dbo].[TP_GetMonatstermine] @TypId int, @TerminArt int, @VonDatum datetime, @BisDatum datetime
+AS
+BEGIN
+    EXEC TP_GetWochentermine @TypId, @TerminArt, @VonDatum, @BisDatum
+END
+GO
+-- tpConnect.GetTermin: one appointment with each of its bookings (the caller takes the first).
+CREATE PROCEDURE [dbo].[TP_GetTermin] @ProjektId int, @LfdNr int
+AS
+BEGIN
+    SELECT t.ProjektID, t.LfdNr, t.Beschreibung, t.Anfang, t.Ende, k.KundenNr, a.SuchName, a.Name1, a.Name2,
+        a.Straße AS Strasse, a.Ort, a.Telefon, b.RessourceID, r.VorgangNr_Regie AS VorgangNr, t.SerienID AS SerienId,
+        t.ProjektNr, t.Sachbearbeiter, t.Zuständiger, b.EventID
+    FROM pm_ProjektTeilaufgaben t
+        LEFT JOIN pm_RessourcenBelegung b ON b.ProjektID = t.ProjektID AND b.TeilaufgabeNr = t.LfdNr
+        LEFT JOIN pm_TeilaufgabenKundenVerknüpfung k ON k.VorgangNr = t.ProjektID AND k.ProjektLfdNr = t.LfdNr
+        LEFT JOIN Adressen a ON a.Nummer = k.KundenNr AND a.Gruppe = 1
+        LEFT JOIN pm_Termin_Regie_Verknüpfung r ON r.ProjektID = t.ProjektID AND r.LfdNr = t.LfdNr
+    WHERE t.ProjektID = @ProjektId AND t.LfdNr = @LfdNr
+END
+GO
+-- tpTermin.CheckFrei: the appointments other than @IgnoreProjektID/@IgnoreLfdNr that overlap
+-- @VonDatum to @BisDatum on a resource the caller put into #TEMP_RessAuswahl; the caller creates
+-- that table on its session for each call, so it is dropped here.
+CREATE PROCEDURE [dbo].[TP_CheckFrei] @VonDatum datetime, @BisDatum datetime, @IgnoreProjektID int, @IgnoreLfdNr int
+AS
+BEGIN
+    SELECT o.Bezeichnung AS Ressource, t.Anfang, t.Ende, t.Beschreibung, a.SuchName AS Kunde
+    FROM pm_ProjektTeilaufgaben t
+        INNER JOIN pm_RessourcenBelegung b ON b.ProjektID = t.ProjektID AND b.TeilaufgabeNr = t.LfdNr
+        INNER JOIN #TEMP_RessAuswahl s ON s.RessourceId = b.RessourceID
+        LEFT JOIN pm_Objekte o ON o.RessourceID = b.RessourceID
+        LEFT JOIN pm_TeilaufgabenKundenVerknüpfung k ON k.VorgangNr = t.ProjektID AND k.ProjektLfdNr = t.LfdNr
+        LEFT JOIN Adressen a ON a.Nummer = k.KundenNr AND a.Gruppe = 1
+    WHERE t.Anfang < @BisDatum AND t.Ende > @VonDatum AND NOT (t.ProjektID = @IgnoreProjektID AND t.LfdNr = @IgnoreLfdNr)
+    ORDER BY t.Anfang
+    DROP TABLE #TEMP_RessAuswahl
+END
+GO
+-- tpTermin.TerminLoeschen/TerminBelegungLoeschen (027): with @RessourceId -1 the appointment with
+-- its bookings, customer link, reminders and order link; else only that resource's booking.
+CREATE PROCEDURE [dbo].[TP_TerminLoeschen] @ProjektId int, @LfdNr int, @RessourceId int
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF @RessourceId <> -1
+    BEGIN
+        DELETE FROM pm_RessourcenBelegung WHERE ProjektID = @ProjektId AND TeilaufgabeNr = @LfdNr AND RessourceID = @RessourceId
+        RETURN
+    END
+    DELETE FROM pm_RessourcenBelegung WHERE ProjektID = @ProjektId AND TeilaufgabeNr = @LfdNr
+    DELETE FROM pm_TeilaufgabenKundenVerknüpfung WHERE VorgangNr = @ProjektId AND ProjektLfdNr = @LfdNr
+    DELETE FROM pm_TeilaufgabenMeldungen WHERE ProjektID = @ProjektId AND LfdNr = @LfdNr
+    DELETE FROM pm_Termin_Regie_Verknüpfung WHERE ProjektID = @ProjektId AND LfdNr = @LfdNr
+    DELETE FROM pm_ProjektTeilaufgaben WHERE ProjektID = @ProjektId AND LfdNr = @LfdNr
+END
+GO
+-- The appointments of series @SerienId as TP_TerminLoeschen deletes one; @Hauptsatz 1 also
+-- deletes the series itself (pm_Serientermine).
+CREATE PROCEDURE [dbo].[TP_SerienterminLoeschen] @SerienId int, @Hauptsatz bit = 1
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM pm_RessourcenBelegung WHERE EXISTS (SELECT 1 FROM pm_ProjektTeilaufgaben t
+        WHERE t.SerienID = @SerienId AND t.ProjektID = pm_RessourcenBelegung.ProjektID AND t.LfdNr = pm_RessourcenBelegung.TeilaufgabeNr)
+    DELETE FROM pm_TeilaufgabenKundenVerknüpfung WHERE EXISTS (SELECT 1 FROM pm_ProjektTeilaufgaben t
+        WHERE t.SerienID = @SerienId AND t.ProjektID = pm_TeilaufgabenKundenVerknüpfung.VorgangNr AND t.LfdNr = pm_TeilaufgabenKundenVerknüpfung.ProjektLfdNr)
+    DELETE FROM pm_TeilaufgabenMeldungen WHERE EXISTS (SELECT 1 FROM pm_ProjektTeilaufgaben t
+        WHERE t.SerienID = @SerienId AND t.ProjektID = pm_TeilaufgabenMeldungen.ProjektID AND t.LfdNr = pm_TeilaufgabenMeldungen.LfdNr)
+    DELETE FROM pm_Termin_Regie_Verknüpfung WHERE EXISTS (SELECT 1 FROM pm_ProjektTeilaufgaben t
+        WHERE t.SerienID = @SerienId AND t.ProjektID = pm_Termin_Regie_Verknüpfung.ProjektID AND t.LfdNr = pm_Termin_Regie_Verknüpfung.LfdNr)
+    DELETE FROM pm_ProjektTeilaufgaben WHERE SerienID = @SerienId
+    IF @Hauptsatz = 1 DELETE FROM pm_Serientermine WHERE ID = @SerienId
+END
+GO
+-- tpSuche: the appointments from @Von to @Bis whose text, customer or resource holds each given
+-- word, at a word's start, or anywhere with @UngenaueSuche.
+CREATE PROCEDURE [dbo].[TP_Suche] @SuchWort nvarchar(255), @SuchWort2 nvarchar(255), @SuchWort3 nvarchar(255), @SuchWort4 nvarchar(255),
+    @SuchWort5 nvarchar(255), @Von datetime, @Bis datetime, @UngenaueSuche bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Vor nvarchar(1) = CASE WHEN @UngenaueSuche = 1 THEN N'' ELSE N' ' END
+    SELECT * FROM (
+        SELECT t.ProjektID AS ProjektId, t.LfdNr, t.Anfang, t.Ende, CAST(t.Beschreibung AS nvarchar(max)) AS Beschreibung,
+            p.Bezeichnung AS Terminart, o.Bezeichnung AS Ressource, k.KundenNr, a.SuchName, a.Name1, a.Ort,
+            N' ' + ISNULL(CAST(t.Beschreibung AS nvarchar(max)), N'') + N' ' + ISNULL(a.SuchName, N'') + N' ' + ISNULL(a.Name1, N'')
+                + N' ' + ISNULL(a.Ort, N'') + N' ' + ISNULL(o.Bezeichnung, N'') + N' ' + ISNULL(t.ProjektNr, N'') AS Text
+        FROM pm_ProjektTeilaufgaben t
+            LEFT JOIN pm_Projekte p ON p.ProjektID = t.ProjektID
+            LEFT JOIN pm_RessourcenBelegung b ON b.ProjektID = t.ProjektID AND b.TeilaufgabeNr = t.LfdNr AND ISNULL(b.RessDADID, -1) = -1
+            LEFT JOIN pm_Objekte o ON o.RessourceID = b.RessourceID
+            LEFT JOIN pm_TeilaufgabenKundenVerknüpfung k ON k.VorgangNr = t.ProjektID AND k.ProjektLfdNr = t.LfdNr
+            LEFT JOIN Adressen a ON a.Nummer = k.KundenNr AND a.Gruppe = 1
+        WHERE t.Anfang <= @Bis AND t.Ende >= @Von) s
+    WHERE (ISNULL(@SuchWort, N'') = N'' OR s.Text LIKE N'%' + @Vor + @SuchWort + N'%')
+        AND (ISNULL(@SuchWort2, N'') = N'' OR s.Text LIKE N'%' + @Vor + @SuchWort2 + N'%')
+        AND (ISNULL(@SuchWort3, N'') = N'' OR s.Text LIKE N'%' + @Vor + @SuchWort3 + N'%')
+        AND (ISNULL(@SuchWort4, N'') = N'' OR s.Text LIKE N'%' + @Vor + @SuchWort4 + N'%')
+        AND (ISNULL(@SuchWort5, N'') = N'' OR s.Text LIKE N'%' + @Vor + @SuchWort5 + N'%')
+    ORDER BY s.Anfang
+END
+GO
+-- 071_QuateroAdressen: the address batch (AdrStapel) of each computer (RechnerId): the addresses
+-- AdrGetStapel picked by the range filter, with their Auswahl ticks (AdrStapelEingrVorschau), read
+-- by the batch functions, prints and exports; columns as 020's batch search and 039's export read them.
+IF OBJECT_ID(N'dbo.AdrAuswahlStapel') IS NULL
+CREATE TABLE AdrAuswahlStapel (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] nvarchar(128) NOT NULL, [Auswahl] bit NULL, [Markiert] bit NULL,
+    [Gruppe] tinyint NOT NULL, [UnterGruppe] smallint NULL, [UnterGruppeText] nvarchar(30) NULL, [Nummer] int NOT NULL, [SuchName] nvarchar(255) NULL, [Anrede] nvarchar(255) NULL,
+    [Name1] nvarchar(255) NULL, [Name2] nvarchar(255) NULL, [Name3] nvarchar(255) NULL, [Straße] nvarchar(255) NULL, [Land] nvarchar(255) NULL,
+    [PLZ] nvarchar(255) NULL, [Ort] nvarchar(255) NULL, [Telefon] nvarchar(255) NULL, [Fax] nvarchar(255) NULL, [eMail] nvarchar(255) NULL,
+    [mobil] nvarchar(255) NULL, [Anlagedatum] datetime NULL, [BankName] nvarchar(255) NULL, [BLZ] int NULL, [BankKontoNummer] nvarchar(255) NULL,
+    [IBAN] nvarchar(255) NULL, [BIC] nvarchar(255) NULL, [KontoInhaber] nvarchar(255) NULL, [Zahlungsfrist] smallint NULL,
+    [Skontofrist] smallint NULL, [Skonto] float NULL, [Rabatt] float NULL, [MwStSatz] float NULL, [Briefanrede] nvarchar(255) NULL,
+    [zuHänden] nvarchar(255) NULL, [Bonität] tinyint NULL, [FibuKontonummer] nvarchar(255) NULL, [Bemerkung] nvarchar(max) NULL,
+    [UserDef1] nvarchar(max) NULL, [UserDef2] nvarchar(max) NULL, [UserDef3] nvarchar(max) NULL, [UserDef4] nvarchar(max) NULL,
+    [UserDef5] nvarchar(max) NULL, [UserDef6] nvarchar(max) NULL, [UserDef7] nvarchar(max) NULL, [UserDef8] nvarchar(max) NULL,
+    [UserDef9] nvarchar(max) NULL, [UserDef10] nvarchar(max) NULL, [UserDef11] datetime NULL, [UserDef12] datetime NULL,
+    [SumUmsatzNetto] float NULL, [SumUmsatzBrutto] float NULL, [AnzahlDebitoren] int NULL)
+GO
+-- AdrGetStapel (AdrConnect.DatenSucheStapel): fills the batch of @RechnerId anew with the addresses
+-- of @Gruppe (and @UnterGruppe, -1 all) inside the ranges ("%" leaves a bound open; a "to" value
+-- compares the start of the field, so "M" to "M" takes every M), the place and remark like @Ort and
+-- @Bemerkung, with @Markiert only the marked ones and with @SelektionAktiv the field criterion
+-- (AdrEingrenzFilterFeldEingrenzung.GetSqlKritKomplett, on MasterTable = AdrAuswahlView); all start
+-- ticked, with their own turnover and number of documents.
+CREATE PROCEDURE [dbo].[AdrGetStapel] @RechnerId nvarchar(128), @Gruppe int, @UnterGruppe int,
+    @SuchnameVon nvarchar(255), @SuchnameBis nvarchar(255), @Name1Von nvarchar(255), @Name1Bis nvarchar(255),
+    @NummerVon int, @NummerBis int, @StraßeVon nvarchar(255), @StraßeBis nvarchar(255), @PLZVon nvarchar(255), @PLZBis nvarchar(255),
+    @Ort nvarchar(255), @SelektionAktiv bit = 0, @SQLSelektionKrit nvarchar(max) = N'', @Bemerkung nvarchar(255) = N'%',
+    @Markiert bit = 0, @ErweitertFilterAktiv bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM AdrAuswahlStapel WHERE RechnerId = @RechnerId
+    DECLARE @sql nvarchar(max) = N'INSERT INTO AdrAuswahlStapel (RechnerId, Auswahl, Markiert, Gruppe, UnterGruppe, UnterGruppeText, Nummer, SuchName, Anrede, Name1, Name2, Name3, [Straße], Land, PLZ, Ort,'
+        + N' Telefon, Fax, eMail, mobil, Anlagedatum, BankName, BLZ, BankKontoNummer, IBAN, BIC, KontoInhaber, Zahlungsfrist, Skontofrist, Skonto, Rabatt, MwStSatz,'
+        + N' Briefanrede, [zuHänden], [Bonität], FibuKontonummer, Bemerkung, UserDef1, UserDef2, UserDef3, UserDef4, UserDef5, UserDef6, UserDef7, UserDef8,'
+        + N' UserDef9, UserDef10, UserDef11, UserDef12, SumUmsatzNetto, SumUmsatzBrutto, AnzahlDebitoren)'
+        + N' SELECT @RechnerId, 1, ISNULL(a.Markiert, 0), a.Gruppe, a.UnterGruppe, (SELECT g.Gruppe FROM AdrGruppe g WHERE g.Nummer = a.UnterGruppe), a.Nummer, a.SuchName, a.Anrede, a.Name1, a.Name2, a.Name3, a.[Straße], a.Land, a.PLZ, a.Ort,'
+        + N' a.Telefon, a.Fax, a.eMail, a.Handy, a.Anlagedatum, a.BankName, a.BLZ, a.BankKontoNummer, a.IBAN, a.BIC, a.KontoInhaber, a.Zahlungsfrist, a.Skontofrist, a.Skonto, a.Rabatt, a.MwStSatz,'
+        + N' a.Briefanrede, a.[zuHänden], a.[Bonität], a.FibuKontonummer, a.Bemerkung, MasterTable.UserDef1, MasterTable.UserDef2, MasterTable.UserDef3, MasterTable.UserDef4,'
+        + N' MasterTable.UserDef5, MasterTable.UserDef6, MasterTable.UserDef7, MasterTable.UserDef8, MasterTable.UserDef9, MasterTable.UserDef10, MasterTable.UserDef11, MasterTable.UserDef12,'
+        + N' (SELECT SUM(s.Netto) FROM AdressenStatistikView s WHERE s.AdrGruppe = a.Gruppe AND s.AdrNummer = a.Nummer AND s.IstEigen = 1),'
+        + N' (SELECT SUM(s.Brutto) FROM AdressenStatistikView s WHERE s.AdrGruppe = a.Gruppe AND s.AdrNummer = a.Nummer AND s.IstEigen = 1),'
+        + N' (SELECT COUNT(*) FROM AdressenStatistikView s WHERE s.AdrGruppe = a.Gruppe AND s.AdrNummer = a.Nummer AND s.IstEigen = 1)'
+        + N' FROM AdrAuswahlView MasterTable INNER JOIN Adressen a ON a.Gruppe = MasterTable.Gruppe AND a.Nummer = MasterTable.Nummer'
+        + N' WHERE a.Gruppe = @Gruppe AND (a.UnterGruppe = @UnterGruppe OR @UnterGruppe = -1) AND a.Nummer >= @NummerVon AND a.Nummer <= @NummerBis'
+        + N' AND (@SuchnameVon = N''%'' OR ISNULL(a.SuchName, N'''') >= @SuchnameVon) AND (@SuchnameBis = N''%'' OR LEFT(ISNULL(a.SuchName, N''''), LEN(@SuchnameBis)) <= @SuchnameBis)'
+        + N' AND (@Name1Von = N''%'' OR ISNULL(a.Name1, N'''') >= @Name1Von) AND (@Name1Bis = N''%'' OR LEFT(ISNULL(a.Name1, N''''), LEN(@Name1Bis)) <= @Name1Bis)'
+        + N' AND (@StrVon = N''%'' OR ISNULL(a.[Straße], N'''') >= @StrVon) AND (@StrBis = N''%'' OR LEFT(ISNULL(a.[Straße], N''''), LEN(@StrBis)) <= @StrBis)'
+        + N' AND (@PLZVon = N''%'' OR ISNULL(a.PLZ, N'''') >= @PLZVon) AND (@PLZBis = N''%'' OR LEFT(ISNULL(a.PLZ, N''''), LEN(@PLZBis)) <= @PLZBis)'
+        + N' AND ISNULL(a.Ort, N'''') LIKE @Ort AND ISNULL(CAST(a.Bemerkung AS nvarchar(max)), N'''') LIKE @Bemerkung AND (@Markiert = 0 OR a.Markiert = 1)'
+    IF @SelektionAktiv = 1 SET @sql = @sql + ISNULL(@SQLSelektionKrit, N'')
+    EXEC sp_executesql @sql, N'@RechnerId nvarchar(128), @Gruppe int, @UnterGruppe int, @SuchnameVon nvarchar(255), @SuchnameBis nvarchar(255), @Name1Von nvarchar(255), @Name1Bis nvarchar(255), @NummerVon int, @NummerBis int, @StrVon nvarchar(255), @StrBis nvarchar(255), @PLZVon nvarchar(255), @PLZBis nvarchar(255), @Ort nvarchar(255), @Bemerkung nvarchar(255), @Markiert bit',
+        @RechnerId = @RechnerId, @Gruppe = @Gruppe, @UnterGruppe = @UnterGruppe, @SuchnameVon = @SuchnameVon, @SuchnameBis = @SuchnameBis,
+        @Name1Von = @Name1Von, @Name1Bis = @Name1Bis, @NummerVon = @NummerVon, @NummerBis = @NummerBis, @StrVon = @StraßeVon, @StrBis = @StraßeBis,
+        @PLZVon = @PLZVon, @PLZBis = @PLZBis, @Ort = @Ort, @Bemerkung = @Bemerkung, @Markiert = @Markiert
+END
+GO
+-- AdrKopieren (AdrConnect.AdresseKopieren, called by Adresse.Kopieren after SetNeueNummer): the
+-- address row under the new number of its group, created today; with the options its phone
+-- numbers (Kontakte, Telefon), notes (AdressenLogbuch), user fields (Selektion, AdressenUserdef),
+-- interests and hyperlinks.
+CREATE PROCEDURE [dbo].[AdrKopieren] @AdrToCopy_Nummer int, @AdrToCopy_Gruppe int, @AdrNummerNeu int,
+    @CopyKontakte bit, @CopyNotizen bit, @CopySelektion bit, @CopyInteressen bit, @CopyHyperlinks bit
+AS
+BEGIN
+    SET NOCOUNT ON
+    INSERT INTO Adressen ([Nummer], [SuchName], [Name1], [Name2], [Straße], [Land], [PLZ], [Ort], [Telefon], [Gruppe], [Anrede], [zuHänden], [Handy], [UnterGruppe], [Fax], [eMail], [Briefanrede], [Bemerkung], [SonderBemerkung], [Anlagedatum], [Markiert], [BankName], [BLZ], [BankKontoNummer], [KontoInhaber], [Bankeinzung], [Bonität], [Bearbeiter], [Rabatt], [Zahlungsfrist], [Skontofrist], [Skonto], [Regie_Zahlungsfrist], [Regie_Skontofrist], [Regie_Skonto], [Mahnen], [PreisGruppe], [Stundenlohn], [LohnkostenProStunde], [VerrechnungssatzProStunde], [FibuKontonummer], [Währungskennzeichen], [Rechnungskopien], [Fahrtzone], [GegenKonto], [MwSt], [MwStSatz], [SchlussTextNummer], [ProvisionsSatz], [Breitengrad], [Langengrad], [VertretenDurch], [Name3], [Website], [IBAN], [BIC], [UStIdNr], [Mandatsnummer], [MandatsDatum], [Lastschriftsequenz], [GläubigerIDLieferant], [ZahlTextNummer], [Meldung], [ZahlzielZuMonatsende], [SkontozielZuMonatsende], [Regie_ZahlzielZuMonatsende], [Regie_SkontozielZuMonatsende], [VKKalkulationsFaktor], [VKKalkulationsTyp], [BankeinzugNurWartungsrechnung], [BreitengradLangengradCheckSumme], [Steuernummer], [DSGVO_Vom], [Terminart], [ArbeitszeitArt], [Meldung2], [RechnungsMail], [UnsereAdressNr], [ElektronRechArt], [ElektronRechLeitwegID])
+    SELECT @AdrNummerNeu, [SuchName], [Name1], [Name2], [Straße], [Land], [PLZ], [Ort], [Telefon], [Gruppe], [Anrede], [zuHänden], [Handy], [UnterGruppe], [Fax], [eMail], [Briefanrede], [Bemerkung], [SonderBemerkung], GETDATE(), [Markiert], [BankName], [BLZ], [BankKontoNummer], [KontoInhaber], [Bankeinzung], [Bonität], [Bearbeiter], [Rabatt], [Zahlungsfrist], [Skontofrist], [Skonto], [Regie_Zahlungsfrist], [Regie_Skontofrist], [Regie_Skonto], [Mahnen], [PreisGruppe], [Stundenlohn], [LohnkostenProStunde], [VerrechnungssatzProStunde], [FibuKontonummer], [Währungskennzeichen], [Rechnungskopien], [Fahrtzone], [GegenKonto], [MwSt], [MwStSatz], [SchlussTextNummer], [ProvisionsSatz], [Breitengrad], [Langengrad], [VertretenDurch], [Name3], [Website], [IBAN], [BIC], [UStIdNr], [Mandatsnummer], [MandatsDatum], [Lastschriftsequenz], [GläubigerIDLieferant], [ZahlTextNummer], [Meldung], [ZahlzielZuMonatsende], [SkontozielZuMonatsende], [Regie_ZahlzielZuMonatsende], [Regie_SkontozielZuMonatsende], [VKKalkulationsFaktor], [VKKalkulationsTyp], [BankeinzugNurWartungsrechnung], [BreitengradLangengradCheckSumme], [Steuernummer], [DSGVO_Vom], [Terminart], [ArbeitszeitArt], [Meldung2], [RechnungsMail], [UnsereAdressNr], [ElektronRechArt], [ElektronRechLeitwegID]
+    FROM Adressen WHERE Gruppe = @AdrToCopy_Gruppe AND Nummer = @AdrToCopy_Nummer
+    IF @CopyKontakte = 1
+        INSERT INTO Telefon (AdrNummer, Bezeichnung, Telefon, AdrGruppe, ZeilenNr, Typ)
+        SELECT @AdrNummerNeu, Bezeichnung, Telefon, AdrGruppe, ZeilenNr, Typ FROM Telefon WHERE AdrGruppe = @AdrToCopy_Gruppe AND AdrNummer = @AdrToCopy_Nummer
+    IF @CopyNotizen = 1
+        INSERT INTO AdressenLogbuch (AdrGruppe, AdrNummer, Datum, Bearbeiter, Erfasser, Bemerkung, Wiedervorlage, WiedervorlageDatum)
+        SELECT AdrGruppe, @AdrNummerNeu, Datum, Bearbeiter, Erfasser, Bemerkung, Wiedervorlage, WiedervorlageDatum FROM AdressenLogbuch WHERE AdrGruppe = @AdrToCopy_Gruppe AND AdrNummer = @AdrToCopy_Nummer
+    IF @CopySelektion = 1
+        INSERT INTO AdressenUserdef (AdrGruppe, AdrNummer, Userdef1, Userdef2, Userdef3, Userdef4, Userdef5, Userdef6, Userdef7, Userdef8, Userdef9, Userdef10, Userdef11, Userdef12)
+        SELECT AdrGruppe, @AdrNummerNeu, Userdef1, Userdef2, Userdef3, Userdef4, Userdef5, Userdef6, Userdef7, Userdef8, Userdef9, Userdef10, Userdef11, Userdef12 FROM AdressenUserdef WHERE AdrGruppe = @AdrToCopy_Gruppe AND AdrNummer = @AdrToCopy_Nummer
+    IF @CopyInteressen = 1
+        INSERT INTO AdressenInteressen (AdrGruppe, AdrNr, InteressenID)
+        SELECT AdrGruppe, @AdrNummerNeu, InteressenID FROM AdressenInteressen WHERE AdrGruppe = @AdrToCopy_Gruppe AND AdrNr = @AdrToCopy_Nummer
+    IF @CopyHyperlinks = 1
+        INSERT INTO AdressenHyperlinks (AdrGruppe, AdrNummer, Hyperlink, Bezeichnung)
+        SELECT AdrGruppe, @AdrNummerNeu, Hyperlink, Bezeichnung FROM AdressenHyperlinks WHERE AdrGruppe = @AdrToCopy_Gruppe AND AdrNummer = @AdrToCopy_Nummer
+END
+GO
+
+-- 047/041 debtors (Quatero.Debitoren): the open-item list and the search, the totals and bookings
+-- of one invoice. Amounts as in the payment list: invoices, credit notes and fees stored negative,
+-- the open amount the negated sum of the bookings with OPBerechnung.
+-- Art 0 all, 1 open, 2 paid, 3 overpaid, 5 due; "##" leaves a text out; the search word matches
+-- the customer's name or number; Grp 0 sorts by customer, 1 by order, 2 by invoice number.
+CREATE PROCEDURE [dbo].[GetDebitoren_OPListe] @Art int, @Grp int, @KdName nvarchar(255), @KdNr nvarchar(50), @VorgNr nvarchar(50),
+    @RechNr nvarchar(50), @RechDatumVon datetime, @RechDatumBis datetime, @OPBetragVon float, @OPBetragBis float,
+    @RechnerId nvarchar(100), @Result bit
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT l.RechNr, l.KdNr, l.KdName, l.VorgNr, l.RechDatum, l.RechBetrag, l.OPBetrag FROM (
+        SELECT r.RechNr, r.KdNr, r.VorgNr, r.RechDatum, DATEADD(day, ISNULL(r.Zahlungsziel, 0), r.RechDatum) AS FälligAm,
+            (SELECT MIN(a.Name1) FROM Adressen a WHERE a.Nummer = r.KdNr AND a.Gruppe = 1) AS KdName,
+            -(SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan IN ('Schlussrechnung', 'Abschlagrechnung', 'Gutschrift')) AS RechBetrag,
+            -(SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.OPBerechnung = 1) AS OPBetrag
+        FROM DebiVerw_Rechnungen r) l
+    WHERE (@RechNr = '##' OR l.RechNr = @RechNr)
+      AND (@VorgNr = '##' OR l.VorgNr = @VorgNr)
+      AND ((@KdName = '##' AND @KdNr = '##') OR l.KdName LIKE @KdName OR CAST(l.KdNr AS nvarchar(50)) = @KdNr)
+      AND l.RechDatum BETWEEN @RechDatumVon AND @RechDatumBis
+      AND l.OPBetrag BETWEEN @OPBetragVon AND @OPBetragBis
+      AND (@Art NOT IN (1, 2, 3, 5) OR (@Art = 1 AND l.OPBetrag > 0) OR (@Art = 2 AND l.OPBetrag = 0) OR (@Art = 3 AND l.OPBetrag < 0)
+           OR (@Art = 5 AND l.OPBetrag > 0 AND l.FälligAm <= GETDATE()))
+    ORDER BY CASE @Grp WHEN 0 THEN CAST(l.KdNr AS nvarchar(50)) WHEN 1 THEN l.VorgNr ELSE l.RechNr END, l.RechDatum, l.RechNr
+END
+GO
+-- DebiSuche: the same list without dates and amounts, for the search box.
+CREATE PROCEDURE [dbo].[Debitoren_Suche] @Art int, @KdName nvarchar(255), @KdNr nvarchar(50), @VorgNr nvarchar(50), @RechNr nvarchar(50)
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT l.RechNr, l.KdNr, l.KdName, l.VorgNr, l.RechDatum, l.RechBetrag, l.OPBetrag FROM (
+        SELECT r.RechNr, r.KdNr, r.VorgNr, r.RechDatum, DATEADD(day, ISNULL(r.Zahlungsziel, 0), r.RechDatum) AS FälligAm,
+            (SELECT MIN(a.Name1) FROM Adressen a WHERE a.Nummer = r.KdNr AND a.Gruppe = 1) AS KdName,
+            -(SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan IN ('Schlussrechnung', 'Abschlagrechnung', 'Gutschrift')) AS RechBetrag,
+            -(SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.OPBerechnung = 1) AS OPBetrag
+        FROM DebiVerw_Rechnungen r) l
+    WHERE (@RechNr = '##' OR l.RechNr = @RechNr)
+      AND (@VorgNr = '##' OR l.VorgNr = @VorgNr)
+      AND ((@KdName = '##' AND @KdNr = '##') OR l.KdName LIKE @KdName OR CAST(l.KdNr AS nvarchar(50)) = @KdNr)
+      AND (@Art NOT IN (1, 2, 3, 5) OR (@Art = 1 AND l.OPBetrag > 0) OR (@Art = 2 AND l.OPBetrag = 0) OR (@Art = 3 AND l.OPBetrag < 0)
+           OR (@Art = 5 AND l.OPBetrag > 0 AND l.FälligAm <= GETDATE()))
+    ORDER BY l.KdName, l.RechDatum, l.RechNr
+END
+GO
+-- The totals of one invoice (Grp 2), order (1) or customer (0) by booking kind (Debiuebersicht.SetSummen):
+-- invoice kinds negated to positive, the others as booked; MahngebSoll the fees charged, MahngebIst
+-- the fees taken back.
+CREATE PROCEDURE [dbo].[GetDebitoren_Uebersicht] @Grp int, @Nr nvarchar(255)
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT -SUM(CASE WHEN KontoEvrovan = 'Schlussrechnung' THEN Betrag ELSE 0 END) AS RechBetrag_SR,
+        -SUM(CASE WHEN KontoEvrovan = 'Abschlagrechnung' THEN Betrag ELSE 0 END) AS RechBetrag_AR,
+        -SUM(CASE WHEN KontoEvrovan = 'Gutschrift' THEN Betrag ELSE 0 END) AS Gutschrift,
+        SUM(CASE WHEN KontoEvrovan = 'Zahlungseingang' THEN Betrag ELSE 0 END) AS Zahlung,
+        SUM(CASE WHEN KontoEvrovan = 'Skonto' THEN Betrag ELSE 0 END) AS Skonto,
+        SUM(CASE WHEN KontoEvrovan = 'Minderung' THEN Betrag ELSE 0 END) AS Minderung,
+        SUM(CASE WHEN KontoEvrovan = 'VerbuchteGutschrift' THEN Betrag ELSE 0 END) AS VerbuchteGutschrift,
+        -SUM(CASE WHEN KontoEvrovan = 'Gutschriftverbuchung' THEN Betrag ELSE 0 END) AS Gutschriftverbuchung,
+        -SUM(CASE WHEN KontoEvrovan = 'Mahngebühr' AND Betrag < 0 THEN Betrag ELSE 0 END) AS MahngebSoll,
+        SUM(CASE WHEN KontoEvrovan = 'Mahngebühr' AND Betrag > 0 THEN Betrag ELSE 0 END) AS MahngebIst,
+        SUM(CASE WHEN KontoEvrovan = 'Sicherheit' THEN Betrag ELSE 0 END) AS Sicherheit,
+        SUM(CASE WHEN KontoEvrovan = 'Gewährleistung' THEN Betrag ELSE 0 END) AS Gewaehrleistung,
+        SUM(CASE WHEN KontoEvrovan = 'Bürgschaft' THEN Betrag ELSE 0 END) AS Buergschaft,
+        SUM(CASE WHEN KontoEvrovan = 'Material' THEN Betrag ELSE 0 END) AS Material,
+        SUM(CASE WHEN KontoEvrovan = 'Lohn' THEN Betrag ELSE 0 END) AS Lohn,
+        SUM(CASE WHEN KontoEvrovan = 'Wartung' THEN Betrag ELSE 0 END) AS Wartung,
+        SUM(CASE WHEN KontoEvrovan = 'Sonderwartung' THEN Betrag ELSE 0 END) AS Sonderwartung,
+        SUM(CASE WHEN KontoEvrovan = 'Fremdleistung' THEN Betrag ELSE 0 END) AS Fremdleistung
+    FROM DebiVerw_Buchungen
+    WHERE (@Grp = 2 AND RechNr = @Nr) OR (@Grp = 1 AND VorgNr = @Nr) OR (@Grp = 0 AND CAST(KdNr AS nvarchar(255)) = @Nr)
+END
+GO
+-- The bookings of one invoice (Debiuebersicht.SetBuchungen): the amount without sign, S for a
+-- negative booking, H for a positive one; the statistic split (Lohn, Material, ...) only with @Statistik.
+CREATE PROCEDURE [dbo].[GetDebitoren_Buchungen] @Grp int, @Nr nvarchar(255), @Statistik bit
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT ID, RechNr, KdNr, VorgNr, Datum, ABS(Betrag) AS Betrag, CASE WHEN Betrag < 0 THEN 'S' ELSE 'H' END AS [S/H],
+        KontoEvrovan AS [Konto Intern], KontoFiBu AS [FiBu Konto], KST, Bemerkung, FiBuGebucht
+    FROM DebiVerw_Buchungen
+    WHERE ((@Grp = 2 AND RechNr = @Nr) OR (@Grp = 1 AND VorgNr = @Nr) OR (@Grp = 0 AND CAST(KdNr AS nvarchar(255)) = @Nr))
+      AND (@Statistik = 1 OR KontoEvrovan NOT IN ('Lohn', 'Material', 'Wartung', 'Sonderwartung', 'Fremdleistung'))
+    ORDER BY Datum, ID
+END
+GO
+-- 047 dunning (Debitor.MahnungDrucken, DebiVerwStapelverarbeitung): the letters of one computer
+-- as prepared for the print (level and fee to print), and the batch's columns of the invoice.
+IF OBJECT_ID(N'dbo.DebiVerw_MahnungDrucken_Auswahl') IS NULL
+CREATE TABLE [dbo].[DebiVerw_MahnungDrucken_Auswahl] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] NVARCHAR(100) NOT NULL, [KdNr] INT NULL, [KdName] NVARCHAR(255) NULL,
+    [RechNr] NVARCHAR(10) NULL, [VorgNr] NVARCHAR(10) NULL, [RechDatum] DATETIME NULL, [RechBetrag] DECIMAL(18, 2) NULL,
+    [Mahngebühren] DECIMAL(18, 2) NULL, [Mahnstufe] INT NULL, [Mahnkosten_Gebührbetrag] DECIMAL(18, 2) NULL,
+    [Mahnkosten_Verzugszinsbetrag] DECIMAL(18, 2) NULL, [MahnDatum] DATETIME NULL, [ZahlungBisher] DECIMAL(18, 2) NULL,
+    [OPBetrag] DECIMAL(18, 2) NULL, [FälligAm] DATETIME NULL, [Sachbearbeiter] NVARCHAR(255) NULL, [ZahlZiel] DATETIME NULL,
+    [ZahlDatum] DATETIME NULL, [ExtBemerkung] NVARCHAR(MAX) NULL, [Abzüge] DECIMAL(18, 2) NULL, [Druckwährung] NVARCHAR(3) NULL,
+    [Hauswährung] NVARCHAR(3) NULL, [DrkWährungFaktor] FLOAT NULL, [Gedruckt] BIT NOT NULL DEFAULT (0))
+GO
+ALTER TABLE [dbo].[DebiVerw_TempAuswahlErweitert] ADD [Sachbearbeiter] NVARCHAR(255) NULL, [Druckwährung] NVARCHAR(3) NULL
+GO
+-- After the print: each letter (all, or only the printed ones unless @GedrucktEgal) raises its
+-- open invoice to the printed level by a fee booking of the printed fee (stored negative); an
+-- invoice already at that level (3 stays 3) gets none.
+CREATE PROCEDURE [dbo].[Debitoren_MahnungenBuchen] @RechnerId nvarchar(100), @MahnGegenkonto nvarchar(50), @MahnDatum datetime, @GedrucktEgal bit
+AS
+BEGIN
+    SET NOCOUNT ON
+    INSERT INTO DebiVerw_Buchungen (RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+    SELECT m.RechNr, m.KdNr, ISNULL(m.VorgNr, ''), @MahnDatum, -ABS(ISNULL(m.Mahngebühren, 0)), ISNULL(@MahnGegenkonto, ''), 'Mahngebühr', '', 1, 0
+    FROM DebiVerw_MahnungDrucken_Auswahl m
+    WHERE m.RechnerId = @RechnerId AND (@GedrucktEgal = 1 OR m.Gedruckt = 1)
+      AND (SELECT COUNT(*) FROM DebiVerw_Buchungen b WHERE b.RechNr = m.RechNr AND b.KontoEvrovan = 'Mahngebühr' AND b.Betrag <= 0) < ISNULL(m.Mahnstufe, 0)
+      AND (SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = m.RechNr AND b.OPBerechnung = 1) < 0
+END
+GO
+-- Fees per letter instead of per invoice: each customer's letter carries the highest fee once, on
+-- its first row; the customer's other rows carry none.
+CREATE PROCEDURE [dbo].[Debitoren_MahngebürenZusammenfassen] @RechnerId nvarchar(100)
+AS
+BEGIN
+    SET NOCOUNT ON
+    UPDATE DebiVerw_MahnungDrucken_Auswahl
+    SET Mahngebühren = (SELECT MAX(m.Mahngebühren) FROM DebiVerw_MahnungDrucken_Auswahl m WHERE m.RechnerId = @RechnerId AND m.KdNr = DebiVerw_MahnungDrucken_Auswahl.KdNr),
+        Mahnkosten_Gebührbetrag = (SELECT MAX(m.Mahnkosten_Gebührbetrag) FROM DebiVerw_MahnungDrucken_Auswahl m WHERE m.RechnerId = @RechnerId AND m.KdNr = DebiVerw_MahnungDrucken_Auswahl.KdNr)
+    WHERE RechnerId = @RechnerId
+      AND ID = (SELECT MIN(m.ID) FROM DebiVerw_MahnungDrucken_Auswahl m WHERE m.RechnerId = @RechnerId AND m.KdNr = DebiVerw_MahnungDrucken_Auswahl.KdNr)
+    UPDATE DebiVerw_MahnungDrucken_Auswahl SET Mahngebühren = 0, Mahnkosten_Gebührbetrag = 0
+    WHERE RechnerId = @RechnerId
+      AND ID <> (SELECT MIN(m.ID) FROM DebiVerw_MahnungDrucken_Auswahl m WHERE m.RechnerId = @RechnerId AND m.KdNr = DebiVerw_MahnungDrucken_Auswahl.KdNr)
+END
+GO
+-- Writes off the open fees of the invoices ticked in the batch list: a positive fee booking of the
+-- open fee, so the level stays.
+CREATE PROCEDURE [dbo].[Debitoren_MahngebührenAusbuchen] @RechnerId nvarchar(100)
+AS
+BEGIN
+    SET NOCOUNT ON
+    INSERT INTO DebiVerw_Buchungen (RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+    SELECT l.RechNr, l.KdNr, ISNULL(l.VorgNr, ''), CAST(GETDATE() AS date), l.OffeneGebühr, '', 'Mahngebühr', 'Ausgebucht', 1, 0
+    FROM (SELECT t.RechNr, t.KdNr, t.VorgNr,
+            -(SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = t.RechNr AND b.KontoEvrovan = 'Mahngebühr') AS OffeneGebühr
+          FROM DebiVerw_TempAuswahlErweitert t WHERE t.RechnerId = @RechnerId AND t.Auswahl = 1) l
+    WHERE l.OffeneGebühr > 0
+END
+GO
+-- Sets the invoices ticked in the batch list back to no dunning level: their fee bookings go.
+CREATE PROCEDURE [dbo].[Debitoren_MahnstufeZurück] @RechnerId nvarchar(100)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM DebiVerw_Buchungen WHERE KontoEvrovan = 'Mahngebühr'
+      AND RechNr IN (SELECT t.RechNr FROM DebiVerw_TempAuswahlErweitert t WHERE t.RechnerId = @RechnerId AND t.Auswahl = 1)
+END
+GO
+
+-- 014 customer service (KDConnect.DatenSuche: KDSuche, KDAnlage.Suchen): the customers (address
+-- group 1) whose number or search name (@SuchFelderOption 1: or Name1), or the name of one of
+-- their plants, is like each of the three patterns; a row per plant below the address in KD_Baum,
+-- one without a plant (AnlageID NULL) unless @NurAnlageAdressen. A leading "@" is dropped as in AdrSuche.
+CREATE PROCEDURE [dbo].[KD_Suche] @SuchBegriff nvarchar(255), @SuchBegriff2 nvarchar(255), @SuchBegriff3 nvarchar(255), @UnterGruppe int,
+    @SuchFelderOption int = 0, @NurAnlageAdressen bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF LEFT(@SuchBegriff, 1) = N'@' SET @SuchBegriff = SUBSTRING(@SuchBegriff, 2, 255)
+    IF LEFT(@SuchBegriff2, 1) = N'@' SET @SuchBegriff2 = SUBSTRING(@SuchBegriff2, 2, 255)
+    IF LEFT(@SuchBegriff3, 1) = N'@' SET @SuchBegriff3 = SUBSTRING(@SuchBegriff3, 2, 255);
+    WITH Unter (BaumID, ObjektID, AdrNummer, Typ) AS (
+        SELECT BaumID, ObjektID, ObjektID, Typ FROM KD_Baum WHERE Typ = 1
+        UNION ALL
+        SELECT b.BaumID, b.ObjektID, u.AdrNummer, b.Typ FROM KD_Baum b INNER JOIN Unter u ON b.ParentID = u.BaumID WHERE b.Typ <> 1)
+    SELECT * FROM (
+        SELECT a.Gruppe, a.UnterGruppe, a.Nummer AS AdrNummer, a.SuchName, a.Name1, a.Name2, a.[Straße], a.PLZ, a.Ort, a.Telefon,
+            x.AnlageID, x.Bezeichnung AS Anlage,
+            CASE WHEN @SuchFelderOption = 1 THEN a.Name1 END AS Name1Suche
+        FROM Adressen a LEFT JOIN (SELECT u.AdrNummer, an.AnlageID, an.Bezeichnung FROM Unter u INNER JOIN KD_Anlagen an ON an.AnlageID = u.ObjektID
+            WHERE u.Typ = 2) x ON x.AdrNummer = a.Nummer
+        WHERE a.Gruppe = 1 AND (@UnterGruppe = -1 OR a.UnterGruppe = @UnterGruppe) AND (@NurAnlageAdressen = 0 OR x.AnlageID IS NOT NULL)) s
+    WHERE (CAST(s.AdrNummer AS nvarchar(20)) LIKE @SuchBegriff OR s.SuchName LIKE @SuchBegriff OR s.Name1Suche LIKE @SuchBegriff OR s.Anlage LIKE @SuchBegriff)
+        AND (CAST(s.AdrNummer AS nvarchar(20)) LIKE @SuchBegriff2 OR s.SuchName LIKE @SuchBegriff2 OR s.Name1Suche LIKE @SuchBegriff2 OR s.Anlage LIKE @SuchBegriff2)
+        AND (CAST(s.AdrNummer AS nvarchar(20)) LIKE @SuchBegriff3 OR s.SuchName LIKE @SuchBegriff3 OR s.Name1Suche LIKE @SuchBegriff3 OR s.Anlage LIKE @SuchBegriff3)
+    ORDER BY s.AdrNummer, s.AnlageID
+END
+GO
+-- 006 KDSuchenGross (KDConnect.KD_SucheDetail): the tree elements of type @BaumTyp (-1 all of
+-- address 1, plant 2, due date 4) whose text with their customer's and plant's names is like each
+-- pattern, only below plants of macro @FilterMakroID unless -1. TypBaumID is the element's node.
+CREATE PROCEDURE [dbo].[KD_SucheDetail] @SuchBegriff nvarchar(255), @SuchBegriff2 nvarchar(255), @SuchBegriff3 nvarchar(255), @BaumTyp int = -1,
+    @FilterMakroID int = -1
+AS
+BEGIN
+    SET NOCOUNT ON;
+    WITH Unter (BaumID, Typ, ObjektID, AdrNummer, AnlageBaumID) AS (
+        SELECT BaumID, Typ, ObjektID, ObjektID, CAST(NULL AS int) FROM KD_Baum WHERE Typ = 1
+        UNION ALL
+        SELECT b.BaumID, b.Typ, b.ObjektID, u.AdrNummer, CASE WHEN b.Typ = 2 THEN b.BaumID ELSE u.AnlageBaumID END
+        FROM KD_Baum b INNER JOIN Unter u ON b.ParentID = u.BaumID WHERE b.Typ <> 1)
+    SELECT ROW_NUMBER() OVER (ORDER BY s.KdNr, s.TypBaumID) AS SortID, s.* FROM (
+        SELECT CASE u.Typ WHEN 1 THEN N'Adresse' WHEN 2 THEN N'Anlage' ELSE N'Fälligkeit' END AS Typ, a.Nummer AS KdNr, a.SuchName, a.Name1, a.Ort,
+            an.Bezeichnung AS Anlage, f.Bezeichnung AS Fälligkeit, f.[Fälligkeit] AS FälligAm, an.AnlageID, u.AnlageBaumID, u.BaumID AS TypBaumID,
+            CAST(a.Nummer AS nvarchar(20)) + N' ' + ISNULL(a.SuchName, N'') + N' ' + ISNULL(a.Name1, N'') + N' ' + ISNULL(an.Bezeichnung, N'')
+                + N' ' + ISNULL(f.Bezeichnung, N'') AS Text
+        FROM Unter u INNER JOIN Adressen a ON a.Gruppe = 1 AND a.Nummer = u.AdrNummer
+            LEFT JOIN KD_Baum ab ON ab.BaumID = u.AnlageBaumID LEFT JOIN KD_Anlagen an ON an.AnlageID = ab.ObjektID
+            LEFT JOIN KD_Fälligkeiten f ON u.Typ = 4 AND f.BaumID = u.BaumID
+        WHERE u.Typ IN (1, 2, 4) AND (@BaumTyp = -1 OR u.Typ = @BaumTyp) AND (@FilterMakroID = -1 OR an.MakroID = @FilterMakroID)) s
+    WHERE s.Text LIKE @SuchBegriff AND s.Text LIKE @SuchBegriff2 AND s.Text LIKE @SuchBegriff3
+END
+GO
+-- KDBaumCheckProvider.BaumSchleifenCheck: a node of KD_Baum whose parents lead round in a circle
+-- (0 if none); if the circle holds an address node, that address and its node. Nodes without a
+-- child left are taken away until only circles stay.
+CREATE PROCEDURE [dbo].[KD_BaumCheckSchleifen] @BaumID int OUTPUT, @AdrNr int OUTPUT, @AdrBaumID int OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    CREATE TABLE #KDRest (BaumID int, ParentID int, Typ int, ObjektID int)
+    INSERT INTO #KDRest SELECT BaumID, ParentID, Typ, ObjektID FROM KD_Baum
+    DECLARE @Weg int = 1
+    WHILE @Weg > 0
+    BEGIN
+        DELETE FROM #KDRest WHERE NOT EXISTS (SELECT 1 FROM #KDRest c WHERE c.ParentID = #KDRest.BaumID)
+        SET @Weg = @@ROWCOUNT
+    END
+    SET @BaumID = ISNULL((SELECT MIN(BaumID) FROM #KDRest), 0)
+    SET @AdrBaumID = ISNULL((SELECT MIN(BaumID) FROM #KDRest WHERE Typ = 1), 0)
+    SET @AdrNr = ISNULL((SELECT ObjektID FROM #KDRest WHERE BaumID = @AdrBaumID), 0)
+    IF @AdrBaumID <> 0 SET @BaumID = @AdrBaumID
+    DROP TABLE #KDRest
+END
+GO
+-- KDConnect.GetRechAdresseFromBaumID: the billing address for the tree node @BaumID: the given
+-- @AdrGrp/@AdrNr if set, else the customer address above the node.
+CREATE PROCEDURE [dbo].[KD_GetRechAdresseFromBaumID] @BaumID int, @PositionsID int, @AdrGrp int OUTPUT, @AdrNr int OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF ISNULL(@AdrNr, 0) <> 0 RETURN
+    DECLARE @ID int = @BaumID, @n int = 0
+    WHILE @ID IS NOT NULL AND @n < 100 AND ISNULL((SELECT Typ FROM KD_Baum WHERE BaumID = @ID), 1) <> 1
+    BEGIN
+        SET @ID = (SELECT ParentID FROM KD_Baum WHERE BaumID = @ID)
+        SET @n = @n + 1
+    END
+    IF EXISTS (SELECT 1 FROM KD_Baum WHERE BaumID = @ID AND Typ = 1)
+        SELECT @AdrGrp = 1, @AdrNr = ObjektID FROM KD_Baum WHERE BaumID = @ID
+END
+GO
+-- 071 Debitoren_LoadAdressenStatistik (AdrConnect.LoadAdressenStatistik, before the statistics of
+-- a customer are shown or printed): brings the debtor figures of the customer's statistics up to
+-- date. Here AdressenStatistikView reckons the open and due amounts and the dunning level from
+-- the debtors' bookings each time it is read, so there is nothing left to load.
+CREATE PROCEDURE [dbo].[Debitoren_LoadAdressenStatistik] @KdNr int
+AS
+BEGIN
+    SET NOCOUNT ON
+END
+GO
+-- 102 orders of goods. Get_Bestellungen_Fuer_Suche (clsDaten_BestellKopf_Anzeige.Get_Bestellungen):
+-- the order heads by number (a "*" is any text; "*" alone: all), status and kind (0: all), with
+-- @MitDatum the order date (else the entry date) from @VonDatum to @BisDatum, the search term in
+-- name, description, search name, commission or order info, the supplier (HKZ), and with
+-- @Artikel_HKZ / @Artikel_Bestellnr only orders with such a line.
+CREATE PROCEDURE [dbo].[Get_Bestellungen_Fuer_Suche] @Nummer nvarchar(255), @BestellStatus int, @Art int, @VonDatum datetime, @BisDatum datetime,
+    @SuchBegriff nvarchar(255), @Von_Lieferant_HKZ nvarchar(255), @Artikel_HKZ nvarchar(255), @Artikel_Bestellnr nvarchar(255), @MitDatum bit
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @S nvarchar(257) = N'%' + ISNULL(@SuchBegriff, N'') + N'%'
+    SELECT k.* FROM BestellKopf k
+    WHERE k.Nummer LIKE REPLACE(@Nummer, N'*', N'%') AND (@BestellStatus = 0 OR k.BestellStatus = @BestellStatus) AND (@Art = 0 OR k.Art = @Art)
+      AND (@MitDatum = 0 OR (ISNULL(k.BestellDatum, k.ErfassungsDatum) >= @VonDatum AND ISNULL(k.BestellDatum, k.ErfassungsDatum) < DATEADD(day, 1, @BisDatum)))
+      AND (ISNULL(@SuchBegriff, N'') = N'' OR ISNULL(k.Name1, N'') LIKE @S OR ISNULL(k.Bezeichnung, N'') LIKE @S OR ISNULL(k.SuchName, N'') LIKE @S
+           OR ISNULL(k.KommissionsNr, N'') LIKE @S OR ISNULL(k.BestellInfo, N'') LIKE @S)
+      AND ISNULL(k.HKZ, N'') LIKE REPLACE(@Von_Lieferant_HKZ, N'*', N'%')
+      AND (@Artikel_HKZ = N'*' AND @Artikel_Bestellnr = N'*' OR EXISTS (SELECT e.ID FROM BestellElemente e WHERE e.KopfNummer = k.Nummer
+           AND ISNULL(e.HKZ, N'') LIKE REPLACE(@Artikel_HKZ, N'*', N'%') AND ISNULL(e.BestellNummer, N'') LIKE REPLACE(@Artikel_Bestellnr, N'*', N'%')))
+    ORDER BY k.Nummer
+END
+GO
+-- The print lists of the orders (clsDaten_BestellKopf_Anzeige.GetDatatable_*DruckVorschau): the
+-- heads with numbers and suppliers from/to ("*": open end), status and kind (0: all) and with
+-- @MitDatum the order date (else the entry date) in the period. @MitEk: the purchase prices of the
+-- lines (Details) are printed.
+CREATE PROCEDURE [dbo].[Get_Bestellungen_Fuer_DruckenVorschau] @Von_Nummer nvarchar(255), @Bis_Nummer nvarchar(255), @BestellStatus int, @Art int,
+    @Von_Lieferant_HKZ nvarchar(255), @Bis_Lieferant_HKZ nvarchar(255), @MitDatum bit, @VonDatum datetime, @BisDatum datetime, @MitEk bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT k.* FROM BestellKopf k
+    WHERE (@Von_Nummer = N'*' OR k.Nummer >= @Von_Nummer) AND (@Bis_Nummer = N'*' OR k.Nummer <= @Bis_Nummer)
+      AND (@Von_Lieferant_HKZ = N'*' OR ISNULL(k.HKZ, N'') >= @Von_Lieferant_HKZ) AND (@Bis_Lieferant_HKZ = N'*' OR ISNULL(k.HKZ, N'') <= @Bis_Lieferant_HKZ)
+      AND (@BestellStatus = 0 OR k.BestellStatus = @BestellStatus) AND (@Art = 0 OR k.Art = @Art)
+      AND (@MitDatum = 0 OR (ISNULL(k.BestellDatum, k.ErfassungsDatum) >= @VonDatum AND ISNULL(k.BestellDatum, k.ErfassungsDatum) < DATEADD(day, 1, @BisDatum)))
+    ORDER BY k.Nummer
+END
+GO
+-- The financial plan: the same heads with the day their amount is due (delivery, else order date,
+-- plus the payment term) and the amount after the discount, by that day.
+CREATE PROCEDURE [dbo].[Get_Bestellungen_Fuer_DruckenVorschau_FinanzPlanung] @Von_Nummer nvarchar(255), @Bis_Nummer nvarchar(255), @BestellStatus int, @Art int,
+    @Von_Lieferant_HKZ nvarchar(255), @Bis_Lieferant_HKZ nvarchar(255), @MitDatum bit, @VonDatum datetime, @BisDatum datetime, @MitEk bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT k.*, DATEADD(day, ISNULL(k.ZahlungZiel, 0), ISNULL(k.LieferDatum, ISNULL(k.BestellDatum, k.ErfassungsDatum))) AS FälligAm,
+           ROUND(ISNULL(k.BestellBetrag, 0) * (1 - ISNULL(k.Skonto, 0)), 2) AS BestellBetragNettoSkonto
+    FROM BestellKopf k
+    WHERE (@Von_Nummer = N'*' OR k.Nummer >= @Von_Nummer) AND (@Bis_Nummer = N'*' OR k.Nummer <= @Bis_Nummer)
+      AND (@Von_Lieferant_HKZ = N'*' OR ISNULL(k.HKZ, N'') >= @Von_Lieferant_HKZ) AND (@Bis_Lieferant_HKZ = N'*' OR ISNULL(k.HKZ, N'') <= @Bis_Lieferant_HKZ)
+      AND (@BestellStatus = 0 OR k.BestellStatus = @BestellStatus) AND (@Art = 0 OR k.Art = @Art)
+      AND (@MitDatum = 0 OR (ISNULL(k.BestellDatum, k.ErfassungsDatum) >= @VonDatum AND ISNULL(k.BestellDatum, k.ErfassungsDatum) < DATEADD(day, 1, @BisDatum)))
+    ORDER BY FälligAm, k.Nummer
+END
+GO
+-- The watch list: the same heads whose goods have not come in and whose watch date (else delivery
+-- date) lies at most @AnzahlTageVorTermin days ahead; with @NurAbrufAuftrag only call-off orders.
+CREATE PROCEDURE [dbo].[Get_Bestellungen_Fuer_DruckenVorschau_Überwachung] @Von_Nummer nvarchar(255), @Bis_Nummer nvarchar(255), @BestellStatus int, @Art int,
+    @Von_Lieferant_HKZ nvarchar(255), @Bis_Lieferant_HKZ nvarchar(255), @MitDatum bit, @VonDatum datetime, @BisDatum datetime,
+    @NurAbrufAuftrag bit = 0, @AnzahlTageVorTermin int = 0, @MitEk bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT k.* FROM BestellKopf k
+    WHERE (@Von_Nummer = N'*' OR k.Nummer >= @Von_Nummer) AND (@Bis_Nummer = N'*' OR k.Nummer <= @Bis_Nummer)
+      AND (@Von_Lieferant_HKZ = N'*' OR ISNULL(k.HKZ, N'') >= @Von_Lieferant_HKZ) AND (@Bis_Lieferant_HKZ = N'*' OR ISNULL(k.HKZ, N'') <= @Bis_Lieferant_HKZ)
+      AND (@BestellStatus = 0 OR k.BestellStatus = @BestellStatus) AND (@Art = 0 OR k.Art = @Art)
+      AND (@MitDatum = 0 OR (ISNULL(k.BestellDatum, k.ErfassungsDatum) >= @VonDatum AND ISNULL(k.BestellDatum, k.ErfassungsDatum) < DATEADD(day, 1, @BisDatum)))
+      AND k.Ware_Eingegangen = 0 AND (@NurAbrufAuftrag = 0 OR k.AbrufAuftrag = 1)
+      AND ISNULL(k.[Überwachungsdatum], k.LieferDatum) < DATEADD(day, @AnzahlTageVorTermin + 1, CAST(CONVERT(varchar(10), GETDATE(), 112) AS datetime))
+    ORDER BY ISNULL(k.[Überwachungsdatum], k.LieferDatum), k.Nummer
+END
+GO
+-- The detailed list: the same heads, each with its lines (purchase price and line amount only with @MitEk).
+CREATE PROCEDURE [dbo].[Get_Bestellungen_Fuer_DruckenVorschau_Details] @Von_Nummer nvarchar(255), @Bis_Nummer nvarchar(255), @BestellStatus int, @Art int,
+    @Von_Lieferant_HKZ nvarchar(255), @Bis_Lieferant_HKZ nvarchar(255), @MitDatum bit, @VonDatum datetime, @BisDatum datetime, @MitEk bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT k.*, e.LaufendeNummer, e.PositionsNummer, e.HKZ AS Pos_HKZ, e.BestellNummer AS Pos_BestellNummer, e.ArtikelNummer AS Pos_ArtikelNummer,
+           e.Text1 AS Pos_Text1, e.Text2 AS Pos_Text2, e.Text3 AS Pos_Text3, e.Stueck AS Pos_Stueck, e.MengenEinheit AS Pos_MengenEinheit,
+           CASE WHEN @MitEk = 1 THEN e.Ek END AS Pos_Ek, CASE WHEN @MitEk = 1 THEN e.Rabatt END AS Pos_Rabatt,
+           CASE WHEN @MitEk = 1 THEN ROUND(ISNULL(e.Stueck, 0) * ISNULL(e.Ek, 0) * (1 - ISNULL(e.Rabatt, 0) / 100) / CASE WHEN ISNULL(e.PreisPer, 0) = 0 THEN 1 ELSE e.PreisPer END, 2) END AS Pos_Betrag
+    FROM BestellKopf k INNER JOIN BestellElemente e ON e.KopfNummer = k.Nummer
+    WHERE (@Von_Nummer = N'*' OR k.Nummer >= @Von_Nummer) AND (@Bis_Nummer = N'*' OR k.Nummer <= @Bis_Nummer)
+      AND (@Von_Lieferant_HKZ = N'*' OR ISNULL(k.HKZ, N'') >= @Von_Lieferant_HKZ) AND (@Bis_Lieferant_HKZ = N'*' OR ISNULL(k.HKZ, N'') <= @Bis_Lieferant_HKZ)
+      AND (@BestellStatus = 0 OR k.BestellStatus = @BestellStatus) AND (@Art = 0 OR k.Art = @Art)
+      AND (@MitDatum = 0 OR (ISNULL(k.BestellDatum, k.ErfassungsDatum) >= @VonDatum AND ISNULL(k.BestellDatum, k.ErfassungsDatum) < DATEADD(day, 1, @BisDatum)))
+    ORDER BY k.Nummer, e.LaufendeNummer
+END
+GO
+-- Bestellung_LaufendeNummerBesetzen (clsDaten_BestellElemente.AddArtikel): the next running number
+-- of the order's lines and, with @IN_PosNrBesetzen, the position number for it (four digits, as
+-- the list numbers them: clsDaten_BestellElemente_Anzeige.NeuNummerieren), else an empty one.
+CREATE PROCEDURE [dbo].[Bestellung_LaufendeNummerBesetzen] @IN_KopfNummer nvarchar(255), @IN_PosNrBesetzen bit,
+    @Out_LaufendeNummer int OUTPUT, @Out_PositionsNummer nvarchar(15) OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    SET @Out_LaufendeNummer = ISNULL((SELECT MAX(LaufendeNummer) FROM BestellElemente WHERE KopfNummer = @IN_KopfNummer), 0) + 1
+    SET @Out_PositionsNummer = N''
+    IF @IN_PosNrBesetzen = 1
+    BEGIN
+        SET @Out_PositionsNummer = CAST(@Out_LaufendeNummer AS nvarchar(15))
+        IF LEN(@Out_PositionsNummer) < 4 SET @Out_PositionsNummer = RIGHT(N'0000' + @Out_PositionsNummer, 4)
+    END
+END
+GO
+-- Bestellung_PositionEinfügen (clsDaten_BestellElemente.Insert): an empty line (with the default
+-- supplier) put in at @IN_LaufendeNummer under @IN_PositionsNummer; the lines from there move one
+-- down, and with @IN_PosErhöhen their numeric position numbers count one up in their width.
+CREATE PROCEDURE [dbo].[Bestellung_PositionEinfügen] @IN_KopfNummer nvarchar(255), @IN_LaufendeNummer int, @IN_PositionsNummer nvarchar(255),
+    @IN_PosErhöhen bit, @IN_VorgabeHKZ nvarchar(255), @Out_LaufendeNummer int OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF @IN_PosErhöhen = 1
+        UPDATE BestellElemente SET PositionsNummer = RIGHT(REPLICATE(N'0', LEN(PositionsNummer)) + CAST(CAST(PositionsNummer AS int) + 1 AS nvarchar(15)), LEN(PositionsNummer))
+        WHERE KopfNummer = @IN_KopfNummer AND LaufendeNummer >= @IN_LaufendeNummer AND ISNUMERIC(PositionsNummer) = 1
+    UPDATE BestellElemente SET LaufendeNummer = LaufendeNummer + 1 WHERE KopfNummer = @IN_KopfNummer AND LaufendeNummer >= @IN_LaufendeNummer
+    INSERT INTO BestellElemente (KopfNummer, LaufendeNummer, PositionsNummer, HKZ, Ek, Rabatt, Rabatt_2, Rabatt_3, LieferDatum)
+    VALUES (@IN_KopfNummer, @IN_LaufendeNummer, @IN_PositionsNummer, @IN_VorgabeHKZ, 0, 0, 0, 0, 0)
+    SET @Out_LaufendeNummer = @IN_LaufendeNummer
+END
+GO
+-- 047 debtors' credit notes, securities and print lists. An open credit is an invoice or credit
+-- note whose open amount is below zero; booking one against an invoice puts VerbuchteGutschrift
+-- (+) on the invoice, Gutschriftverbuchung (-) on the credit note and a row in
+-- DebiVerw_VerbuchteGutschriften (as DebiConnect.Debitoren_GutschriftAusbuchen takes them back).
+IF OBJECT_ID(N'dbo.DebiVerw_TempGsAuswahl') IS NULL
+CREATE TABLE [dbo].[DebiVerw_TempGsAuswahl] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] NVARCHAR(100) NOT NULL, [Auswahl] BIT NOT NULL DEFAULT (0),
+    [VerbuchBetrag] DECIMAL(18, 2) NULL, [VerbuchRechNr] NVARCHAR(10) NULL, [GsNr] NVARCHAR(10) NULL, [GsBetrag] DECIMAL(18, 2) NULL,
+    [KdNr] INT NULL, [KdName] NVARCHAR(255) NULL, [VorgNr] NVARCHAR(10) NULL, [Datum] DATETIME NULL, [Beschreibung] NVARCHAR(255) NULL)
+GO
+ALTER TABLE DebiVerw_Sicherheiten ADD [KdNr] int NULL, [VorgNr] nvarchar(10) NULL
+GO
+-- The customer's open credits offered against one invoice (DebiVerwGutschriftAuswahl).
+CREATE PROCEDURE [dbo].[GetDebitoren_GutschriftenZumVerbuchen] @KdNr int, @RechNr nvarchar(10), @RechnerId nvarchar(100)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM DebiVerw_TempGsAuswahl WHERE RechnerId = @RechnerId
+    INSERT INTO DebiVerw_TempGsAuswahl (RechnerId, Auswahl, VerbuchBetrag, VerbuchRechNr, GsNr, GsBetrag, KdNr, KdName, VorgNr, Datum, Beschreibung)
+    SELECT @RechnerId, 0, 0, @RechNr, l.RechNr, -l.OPBetrag, l.KdNr, (SELECT MIN(a.Name1) FROM Adressen a WHERE a.Nummer = l.KdNr AND a.Gruppe = 1),
+        l.VorgNr, l.RechDatum, 'Gutschrift'
+    FROM (SELECT r.RechNr, r.KdNr, r.VorgNr, r.RechDatum,
+            -(SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.OPBerechnung = 1) AS OPBetrag
+          FROM DebiVerw_Rechnungen r WHERE r.KdNr = @KdNr AND r.RechNr <> @RechNr) l
+    WHERE l.OPBetrag < 0
+    ORDER BY l.RechDatum, l.RechNr
+END
+GO
+-- Books the credits ticked in DebiVerw_TempGsAuswahl with their amounts against their invoice.
+CREATE PROCEDURE [dbo].[Debitoren_GutschriftAuswahl_Verbuchen] @RechnerId nvarchar(100)
+AS
+BEGIN
+    SET NOCOUNT ON
+    INSERT INTO DebiVerw_Buchungen (RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+    SELECT t.VerbuchRechNr, r.KdNr, ISNULL(r.VorgNr, ''), CAST(GETDATE() AS date), t.VerbuchBetrag, '', 'VerbuchteGutschrift', t.GsNr, 1, 0
+    FROM DebiVerw_TempGsAuswahl t INNER JOIN DebiVerw_Rechnungen r ON r.RechNr = t.VerbuchRechNr
+    WHERE t.RechnerId = @RechnerId AND t.Auswahl = 1 AND t.VerbuchBetrag > 0
+    INSERT INTO DebiVerw_Buchungen (RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+    SELECT t.GsNr, t.KdNr, ISNULL(t.VorgNr, ''), CAST(GETDATE() AS date), -t.VerbuchBetrag, '', 'Gutschriftverbuchung', t.VerbuchRechNr, 1, 0
+    FROM DebiVerw_TempGsAuswahl t WHERE t.RechnerId = @RechnerId AND t.Auswahl = 1 AND t.VerbuchBetrag > 0
+    INSERT INTO DebiVerw_VerbuchteGutschriften (RechNr, GsNr, Betrag, Datum)
+    SELECT t.VerbuchRechNr, t.GsNr, t.VerbuchBetrag, CAST(GETDATE() AS date)
+    FROM DebiVerw_TempGsAuswahl t WHERE t.RechnerId = @RechnerId AND t.Auswahl = 1 AND t.VerbuchBetrag > 0
+    DELETE FROM DebiVerw_TempGsAuswahl WHERE RechnerId = @RechnerId
+END
+GO
+-- Books one open credit against one open invoice (DebiVerwGutschriftenVerw): as much as both
+-- leave open.
+CREATE PROCEDURE [dbo].[Debitoren_Gutschrift_Verbuchen] @GsNr nvarchar(10), @RechNr nvarchar(10)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Gs float, @Op float, @Betrag float
+    SET @Gs = (SELECT ISNULL(SUM(Betrag), 0) FROM DebiVerw_Buchungen WHERE RechNr = @GsNr AND OPBerechnung = 1)
+    SET @Op = -(SELECT ISNULL(SUM(Betrag), 0) FROM DebiVerw_Buchungen WHERE RechNr = @RechNr AND OPBerechnung = 1)
+    SET @Betrag = CASE WHEN @Gs < @Op THEN @Gs ELSE @Op END
+    IF @Betrag > 0
+    BEGIN
+        INSERT INTO DebiVerw_Buchungen (RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+        SELECT RechNr, KdNr, ISNULL(VorgNr, ''), CAST(GETDATE() AS date), @Betrag, '', 'VerbuchteGutschrift', @GsNr, 1, 0 FROM DebiVerw_Rechnungen WHERE RechNr = @RechNr
+        INSERT INTO DebiVerw_Buchungen (RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+        SELECT RechNr, KdNr, ISNULL(VorgNr, ''), CAST(GETDATE() AS date), -@Betrag, '', 'Gutschriftverbuchung', @RechNr, 1, 0 FROM DebiVerw_Rechnungen WHERE RechNr = @GsNr
+        INSERT INTO DebiVerw_VerbuchteGutschriften (RechNr, GsNr, Betrag, Datum) VALUES (@RechNr, @GsNr, @Betrag, CAST(GETDATE() AS date))
+    END
+END
+GO
+-- The customers with credit notes (DebiVerwGutschriftenVerw): Art 1 with open credit, 2 with
+-- credit booked against invoices, 0 all; GsBetrag the open credit. "%" leaves number or name out.
+CREATE PROCEDURE [dbo].[GetDebitoren_GutschriftenGefiltert] @Art int, @KdNr nvarchar(50), @KdName nvarchar(255), @GsBetragVon float, @GsBetragBis float
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT l.KdNr, l.KdName, l.GsBetrag FROM (
+        SELECT r.KdNr, MIN(a.Name1) AS KdName,
+            SUM(CASE WHEN o.OPBetrag < 0 THEN -o.OPBetrag ELSE 0 END) AS GsBetrag,
+            SUM(CASE WHEN EXISTS (SELECT v.ID FROM DebiVerw_VerbuchteGutschriften v WHERE v.GsNr = r.RechNr) THEN 1 ELSE 0 END) AS Verrechnet,
+            SUM(CASE WHEN EXISTS (SELECT b.ID FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Gutschrift') OR o.OPBetrag < 0 THEN 1 ELSE 0 END) AS Gutschriften
+        FROM DebiVerw_Rechnungen r
+        INNER JOIN (SELECT r2.RechNr, -(SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r2.RechNr AND b.OPBerechnung = 1) AS OPBetrag
+                    FROM DebiVerw_Rechnungen r2) o ON o.RechNr = r.RechNr
+        LEFT JOIN Adressen a ON a.Nummer = r.KdNr AND a.Gruppe = 1
+        GROUP BY r.KdNr) l
+    WHERE l.Gutschriften > 0 AND (@KdNr = '%' OR CAST(l.KdNr AS nvarchar(50)) = @KdNr) AND (@KdName = '%' OR l.KdName LIKE @KdName)
+      AND l.GsBetrag BETWEEN @GsBetragVon AND @GsBetragBis
+      AND (@Art NOT IN (1, 2) OR (@Art = 1 AND l.GsBetrag > 0) OR (@Art = 2 AND l.Verrechnet > 0))
+    ORDER BY l.KdName, l.KdNr
+END
+GO
+-- One customer's credits: Art 1 the open ones, 2 those booked against invoices (one row per
+-- booking), 0 all its credit notes.
+CREATE PROCEDURE [dbo].[GetDebitoren_GutschriftenAuswahl] @Art int, @KdNr nvarchar(50)
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF @Art = 2
+        SELECT v.GsNr, v.RechNr, v.Betrag AS VerbBetrag, v.Datum FROM DebiVerw_VerbuchteGutschriften v
+        INNER JOIN DebiVerw_Rechnungen r ON r.RechNr = v.GsNr WHERE CAST(r.KdNr AS nvarchar(50)) = @KdNr ORDER BY v.Datum, v.GsNr
+    ELSE
+        SELECT l.RechNr AS GsNr, l.KdNr, l.VorgNr, l.RechDatum AS Datum, -l.OPBetrag AS GsBetrag FROM (
+            SELECT r.RechNr, r.KdNr, r.VorgNr, r.RechDatum,
+                -(SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.OPBerechnung = 1) AS OPBetrag,
+                (SELECT COUNT(*) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Gutschrift') AS Gutschrift
+            FROM DebiVerw_Rechnungen r WHERE CAST(r.KdNr AS nvarchar(50)) = @KdNr) l
+        WHERE (@Art = 1 AND l.OPBetrag < 0) OR (@Art <> 1 AND l.Gutschrift > 0)
+        ORDER BY l.RechDatum, l.RechNr
+END
+GO
+-- The securities kept back on invoices (DebiVerwSicherheiten): Typ 0 warranty (Gewährleistung),
+-- 1 guarantee (Bürgschaft); Art 1 running (still kept), 2 booked out, 5 due (running and its end
+-- date past), 0 all. Betrag is what is still kept.
+CREATE PROCEDURE [dbo].[GetDebitoren_Sicherheiten] @Art int, @Typ int
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT l.KdNr, l.KdName, l.RechNr, l.VorgNr, l.Betrag, l.BeginnDatum, l.EndeDatum FROM (
+        SELECT r.KdNr, (SELECT MIN(a.Name1) FROM Adressen a WHERE a.Nummer = r.KdNr AND a.Gruppe = 1) AS KdName, r.RechNr, r.VorgNr,
+            (SELECT SUM(b.Betrag) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr
+               AND b.KontoEvrovan = CASE @Typ WHEN 1 THEN 'Bürgschaft' ELSE 'Gewährleistung' END) AS Betrag,
+            CAST((SELECT MIN(s.BeginnDatum) FROM DebiVerw_Sicherheiten s WHERE s.RechNr = r.RechNr) AS datetime) AS BeginnDatum,
+            CAST((SELECT MAX(s.EndeDatum) FROM DebiVerw_Sicherheiten s WHERE s.RechNr = r.RechNr) AS datetime) AS EndeDatum
+        FROM DebiVerw_Rechnungen r) l
+    WHERE l.Betrag IS NOT NULL
+      AND (@Art NOT IN (1, 2, 5) OR (@Art = 1 AND l.Betrag > 0) OR (@Art = 2 AND l.Betrag <= 0)
+           OR (@Art = 5 AND l.Betrag > 0 AND l.EndeDatum <= GETDATE()))
+    ORDER BY l.KdNr, l.RechNr
+END
+GO
+-- 104 creditors' print lists (KrediVerwDruckEingangsliste: invoice list, booking details, payment
+-- proposal) and credit notes booked against invoices. The print lists of one computer stand in
+-- KrediVerw_Temp_RechnungAuswahlErweitert, all ticked; Gruppierung holds the value the list is
+-- grouped by (Sortierung 1 RechDatum, 2 RechNr, 3 BelegNr, 4 LiefNr, 5 Konto, 6 GegenKonto,
+-- 7 Kostenstelle, 8 ValutaDatum, 9 LiefName, 10 RechBetrag, 11 ZahlDatum).
+IF OBJECT_ID(N'dbo.KrediVerw_Temp_RechnungAuswahlErweitert') IS NULL
+CREATE TABLE [dbo].[KrediVerw_Temp_RechnungAuswahlErweitert] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] NVARCHAR(100) NOT NULL, [Auswahl] BIT NOT NULL DEFAULT (1),
+    [RechNr] NVARCHAR(255) NOT NULL, [LiefNr] INT NOT NULL, [LiefName] NVARCHAR(255) NULL, [BelegNr] NVARCHAR(255) NULL,
+    [RechDatum] DATETIME NULL, [ValutaDatum] DATETIME NULL, [FälligAm] DATETIME NULL, [SkontoBis] DATETIME NULL, [ZahlDatum] DATETIME NULL,
+    [RechBetrag] DECIMAL(18, 2) NULL, [RechBetragNetto] DECIMAL(18, 2) NULL, [UST] DECIMAL(5, 2) NULL, [USTBetrag] DECIMAL(18, 2) NULL,
+    [ZahlungBisher] DECIMAL(18, 2) NULL, [Skonto] DECIMAL(18, 2) NULL, [Minderung] DECIMAL(18, 2) NULL, [Gutschrift] DECIMAL(18, 2) NULL,
+    [OPBetrag] DECIMAL(18, 2) NULL, [Konto] NVARCHAR(50) NULL, [GegenKonto] NVARCHAR(50) NULL, [Kostenstelle] NVARCHAR(50) NULL,
+    [Kommission] NVARCHAR(255) NULL, [Sachbearbeiter] NVARCHAR(255) NULL, [KontoEvrovan] NVARCHAR(50) NULL, [Betrag] DECIMAL(18, 2) NULL,
+    [Bemerkung] NVARCHAR(MAX) NULL, [Gruppierung] NVARCHAR(255) NULL)
+GO
+-- The invoices in the filter, one row each, or with @Detailbuchungen one row per booking (its
+-- kind, amount as booked, date and remark). RechnungsArt 1 open, 2 paid, 3 overpaid, else all;
+-- @Skontoabzugfähig: open with discount still to take on @VonSkontoDatum; @Fällig: open and due
+-- by @BisFälligDatum.
+CREATE PROCEDURE [dbo].[GetKreditoren_AllRechnungenGefiltert] @VonLiefNr int, @BisLiefNr int, @VonLiefName nvarchar(255), @BisLiefName nvarchar(255),
+    @VonRechNr nvarchar(255), @BisRechNr nvarchar(255), @VonBelegNr nvarchar(255), @BisBelegNr nvarchar(255), @Sachbearbeiter nvarchar(255),
+    @VonRechDatum datetime, @BisRechDatum datetime, @VonValutaDatum datetime, @BisValutaDatum datetime, @VonZahlDatum datetime, @BisZahlDatum datetime,
+    @VonKonto nvarchar(50), @BisKonto nvarchar(50), @VonGegenKonto nvarchar(50), @BisGegenKonto nvarchar(50), @VonKST nvarchar(50), @BisKST nvarchar(50),
+    @VonKommission nvarchar(255), @BisKommission nvarchar(255), @VonUST float, @BisUST float, @Bankeinzug int, @RechnerId nvarchar(100),
+    @RechnungsArt int, @Sortierung int, @Detailbuchungen bit, @Skontoabzugfähig bit, @Fällig bit, @VonSkontoDatum datetime, @BisFälligDatum datetime
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM KrediVerw_Temp_RechnungAuswahlErweitert WHERE RechnerId = @RechnerId
+    SELECT l.*, ROUND(l.RechBetrag * 100 / (100 + l.UST), 2) AS RechBetragNetto INTO #Kredi FROM (
+        SELECT r.RechNr, r.LiefNr, r.BelegNr, r.RechDatum, r.ValutaDatum, r.UST, r.Konto, r.Kostenstelle, r.Kommission, r.Sachbearbeiter, r.Bankeinzug,
+            DATEADD(day, r.ZahlZiel, r.ValutaDatum) AS FälligAm, DATEADD(day, r.SkontoZiel, r.ValutaDatum) AS SkontoBis, ISNULL(r.SkontoSatz, 0) AS SkontoSatz,
+            (SELECT MIN(a.Name1) FROM Adressen a WHERE a.Nummer = r.LiefNr AND a.Gruppe = 3) AS LiefName,
+            (SELECT MIN(b.KontoFiBu) FROM KrediVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.LiefNr = r.LiefNr AND b.KontoEvrovan IN ('Eingangsrechnung', 'KPL', 'VER', 'Gutschrift')) AS GegenKonto,
+            (SELECT MAX(b.Datum) FROM KrediVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.LiefNr = r.LiefNr AND b.KontoEvrovan = 'Zahlungsausgang') AS ZahlDatum,
+            -(SELECT ISNULL(SUM(b.Betrag), 0) FROM KrediVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.LiefNr = r.LiefNr AND b.KontoEvrovan IN ('Eingangsrechnung', 'KPL', 'VER', 'Gutschrift')) AS RechBetrag,
+            (SELECT ISNULL(SUM(b.Betrag), 0) FROM KrediVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.LiefNr = r.LiefNr AND b.KontoEvrovan = 'Zahlungsausgang') AS ZahlungBisher,
+            (SELECT ISNULL(SUM(b.Betrag), 0) FROM KrediVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.LiefNr = r.LiefNr AND b.KontoEvrovan IN ('Skonto', 'ZahlungsSkonto')) AS Skonto,
+            (SELECT ISNULL(SUM(b.Betrag), 0) FROM KrediVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.LiefNr = r.LiefNr AND b.KontoEvrovan IN ('Minderung', 'ZahlungsMinderung')) AS Minderung,
+            (SELECT ISNULL(SUM(b.Betrag), 0) FROM KrediVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.LiefNr = r.LiefNr AND b.KontoEvrovan IN ('VerbuchteGutschrift', 'GSV')) AS Gutschrift,
+            -(SELECT ISNULL(SUM(b.Betrag), 0) FROM KrediVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.LiefNr = r.LiefNr AND b.OPBerechnung = 1) AS OPBetrag
+        FROM KrediVerw_Rechnungen r) l
+    WHERE l.LiefNr BETWEEN @VonLiefNr AND @BisLiefNr
+      AND (@VonRechNr = '%' OR l.RechNr >= @VonRechNr) AND (@BisRechNr = '%' OR l.RechNr <= @BisRechNr)
+      AND (@VonBelegNr = '%' OR l.BelegNr >= @VonBelegNr) AND (@BisBelegNr = '%' OR l.BelegNr <= @BisBelegNr)
+      AND (@VonLiefName = '%' OR l.LiefName >= @VonLiefName) AND (@BisLiefName = '%' OR l.LiefName <= @BisLiefName)
+      AND (@VonKonto = '%' OR l.Konto >= @VonKonto) AND (@BisKonto = '%' OR l.Konto <= @BisKonto)
+      AND (@VonGegenKonto = '%' OR l.GegenKonto >= @VonGegenKonto) AND (@BisGegenKonto = '%' OR l.GegenKonto <= @BisGegenKonto)
+      AND (@VonKST = '%' OR l.Kostenstelle >= @VonKST) AND (@BisKST = '%' OR l.Kostenstelle <= @BisKST)
+      AND (@VonKommission = '%' OR l.Kommission >= @VonKommission) AND (@BisKommission = '%' OR l.Kommission <= @BisKommission)
+      AND (ISNULL(@Sachbearbeiter, '%') = '%' OR l.Sachbearbeiter = @Sachbearbeiter)
+      AND l.RechDatum BETWEEN @VonRechDatum AND @BisRechDatum AND l.ValutaDatum BETWEEN @VonValutaDatum AND @BisValutaDatum
+      AND ISNULL(l.ZahlDatum, @VonZahlDatum) BETWEEN @VonZahlDatum AND @BisZahlDatum
+      AND l.UST BETWEEN @VonUST AND @BisUST
+      AND (@Bankeinzug = 0 OR (@Bankeinzug = 1 AND l.Bankeinzug = 1) OR (@Bankeinzug = 2 AND l.Bankeinzug = 0))
+      AND (@RechnungsArt NOT IN (1, 2, 3) OR (@RechnungsArt = 1 AND l.OPBetrag > 0) OR (@RechnungsArt = 2 AND l.OPBetrag = 0) OR (@RechnungsArt = 3 AND l.OPBetrag < 0))
+      AND (@Skontoabzugfähig = 0 OR (l.OPBetrag > 0 AND l.SkontoSatz > 0 AND l.SkontoBis >= @VonSkontoDatum))
+      AND (@Fällig = 0 OR (l.OPBetrag > 0 AND l.FälligAm <= @BisFälligDatum))
+    INSERT INTO KrediVerw_Temp_RechnungAuswahlErweitert (RechnerId, Auswahl, RechNr, LiefNr, LiefName, BelegNr, RechDatum, ValutaDatum, FälligAm, SkontoBis,
+        ZahlDatum, RechBetrag, RechBetragNetto, UST, USTBetrag, ZahlungBisher, Skonto, Minderung, Gutschrift, OPBetrag, Konto, GegenKonto, Kostenstelle,
+        Kommission, Sachbearbeiter, KontoEvrovan, Betrag, Bemerkung, Gruppierung)
+    SELECT @RechnerId, 1, k.RechNr, k.LiefNr, k.LiefName, k.BelegNr, k.RechDatum, k.ValutaDatum, k.FälligAm, k.SkontoBis,
+        CASE WHEN @Detailbuchungen = 1 THEN b.Datum ELSE k.ZahlDatum END, k.RechBetrag, k.RechBetragNetto, k.UST, k.RechBetrag - k.RechBetragNetto,
+        k.ZahlungBisher, k.Skonto, k.Minderung, k.Gutschrift, k.OPBetrag, k.Konto, k.GegenKonto, k.Kostenstelle, k.Kommission, k.Sachbearbeiter,
+        b.KontoEvrovan, b.Betrag, b.Bemerkung,
+        CASE @Sortierung WHEN 1 THEN CAST(k.RechDatum AS nvarchar(30)) WHEN 2 THEN k.RechNr WHEN 3 THEN k.BelegNr WHEN 4 THEN CAST(k.LiefNr AS nvarchar(20))
+            WHEN 5 THEN k.Konto WHEN 6 THEN k.GegenKonto WHEN 7 THEN k.Kostenstelle WHEN 8 THEN CAST(k.ValutaDatum AS nvarchar(30))
+            WHEN 10 THEN CAST(k.RechBetrag AS nvarchar(30)) WHEN 11 THEN CAST(k.ZahlDatum AS nvarchar(30)) ELSE k.LiefName END
+    FROM #Kredi k LEFT JOIN KrediVerw_Buchungen b ON @Detailbuchungen = 1 AND b.RechNr = k.RechNr AND b.LiefNr = k.LiefNr
+    ORDER BY k.LiefNr, k.RechNr
+    DROP TABLE #Kredi
+END
+GO
+-- The supplier's open credits (open amount below zero) offered against one invoice
+-- (KrediVerwGutschriftAuswahl), to be booked on @BuchDatum.
+CREATE PROCEDURE [dbo].[GetKreditoren_GutschriftenZumVerbuchen] @LiefNr int, @RechNr nvarchar(255), @BuchDatum datetime, @RechnerId nvarchar(100)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM KrediVerw_TempGsAuswahl WHERE RechnerId = @RechnerId
+    INSERT INTO KrediVerw_TempGsAuswahl (RechnerId, Auswahl, VerbuchBetrag, VerbuchRechNr, GsNr, GsBetrag, LiefNr, LiefName, VorgNr, Datum, Beschreibung)
+    SELECT @RechnerId, 0, 0, @RechNr, l.RechNr, -l.OPBetrag, l.LiefNr, (SELECT MIN(a.Name1) FROM Adressen a WHERE a.Nummer = l.LiefNr AND a.Gruppe = 3),
+        'NO_Vorg', @BuchDatum, l.BelegNr
+    FROM (SELECT r.RechNr, r.LiefNr, r.BelegNr, r.RechDatum,
+            -(SELECT ISNULL(SUM(b.Betrag), 0) FROM KrediVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.LiefNr = r.LiefNr AND b.OPBerechnung = 1) AS OPBetrag
+          FROM KrediVerw_Rechnungen r WHERE r.LiefNr = @LiefNr AND r.RechNr <> @RechNr) l
+    WHERE l.OPBetrag < 0
+    ORDER BY l.RechDatum, l.RechNr
+END
+GO
+-- Books the credits ticked in KrediVerw_TempGsAuswahl with their amounts against their invoice:
+-- VerbuchteGutschrift (+) on the invoice, Gutschriftverbuchung (-) on the credit note and the link
+-- row (as KrediConnect.Kreditoren_GutschriftAusbuchen takes them back).
+CREATE PROCEDURE [dbo].[Kreditoren_GutschriftAuswahl_Verbuchen] @RechnerId nvarchar(100)
+AS
+BEGIN
+    SET NOCOUNT ON
+    INSERT INTO KrediVerw_Buchungen (RechNr, LiefNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+    SELECT VerbuchRechNr, LiefNr, 'NO_Vorg', Datum, VerbuchBetrag, '', 'VerbuchteGutschrift', GsNr, 1, 0
+    FROM KrediVerw_TempGsAuswahl WHERE RechnerId = @RechnerId AND Auswahl = 1 AND VerbuchBetrag > 0
+    INSERT INTO KrediVerw_Buchungen (RechNr, LiefNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+    SELECT GsNr, LiefNr, 'NO_Vorg', Datum, -VerbuchBetrag, '', 'Gutschriftverbuchung', VerbuchRechNr, 1, 0
+    FROM KrediVerw_TempGsAuswahl WHERE RechnerId = @RechnerId AND Auswahl = 1 AND VerbuchBetrag > 0
+    INSERT INTO KrediVerw_VerbuchteGutschriften (RechNr, GsNr, LiefNr, Betrag, Datum)
+    SELECT VerbuchRechNr, GsNr, LiefNr, VerbuchBetrag, Datum
+    FROM KrediVerw_TempGsAuswahl WHERE RechnerId = @RechnerId AND Auswahl = 1 AND VerbuchBetrag > 0
+    DELETE FROM KrediVerw_TempGsAuswahl WHERE RechnerId = @RechnerId
+END
+GO
+-- One invoice's row of this computer's payment list after credits were booked: its open amount
+-- again, the payment proposed being what stays open after the discount.
+CREATE PROCEDURE [dbo].[Kreditoren_RefreshZahlungsausgangAuswahl] @RechNr nvarchar(255), @LiefNr int, @RechnerId nvarchar(100)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @OP float
+    SET @OP = -(SELECT ISNULL(SUM(Betrag), 0) FROM KrediVerw_Buchungen WHERE RechNr = @RechNr AND LiefNr = @LiefNr AND OPBerechnung = 1 AND ISNULL(Tag, '') <> 'SkontoVorschlag')
+    UPDATE KrediVerw_TempAuswahl SET OPBetrag = @OP, Zahlbetrag = @OP - ISNULL(Skonto, 0)
+    WHERE RechnerId = @RechnerId AND RechNr = @RechNr AND LiefNr = @LiefNr
+END
+GO
+-- 022/103 order statistics (clsAuftragStatistikDaten.DatenErmitteln, the customer information's
+-- project nodes): one row per document of an order (Auftrag_Druckdatum; Status 10 BL blank, 20 AG
+-- offer, 30 MB material, 40 AU confirmation, 50 LS delivery note, 60 AB part invoice, 70 SR final
+-- invoice, 80 GS credit note) of one order, or of the orders of one customer (invoice address),
+-- printed in the range. An invoice's Betrag is its net amount in the debtors' ledger, with its
+-- payments; the other documents carry no amount. With @JoinMitKISTempTabelle (a computer id)
+-- only orders holding an article ticked in that computer's KIS_ArtikelAuswahl.
+CREATE PROCEDURE [dbo].[AB_StatistikDaten] @AuftragNr varchar(10), @KundenNummer int, @VonDatum datetime, @BisDatum datetime,
+    @NurGedruckte bit, @JoinMitKISTempTabelle varchar(100)
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT CASE d.Status WHEN 10 THEN 'BL' WHEN 20 THEN 'AG' WHEN 30 THEN 'MB' WHEN 40 THEN 'AU' WHEN 50 THEN 'LS' WHEN 60 THEN 'AB'
+            WHEN 70 THEN 'SR' WHEN 80 THEN 'GS' ELSE '' END AS Art,
+        d.Nummer, d.AuftragNr, d.DruckDatum AS Datum, CASE WHEN d.DruckDatum IS NULL THEN 0 ELSE 1 END AS Gedruckt,
+        'n.def.' AS NACHTRKZ, a.PROBEZ AS PROJEKTBEZ,
+        CASE WHEN d.Status IN (60, 70, 80) THEN
+            -(SELECT ISNULL(SUM(b.Betrag * 100 / (100 + ISNULL(r.UST, 0))), 0) FROM DebiVerw_Buchungen b INNER JOIN DebiVerw_Rechnungen r ON r.RechNr = b.RechNr
+              WHERE b.RechNr = d.Nummer AND b.KontoEvrovan IN ('Schlussrechnung', 'Abschlagrechnung', 'Gutschrift'))
+            ELSE 0 END AS Betrag,
+        (SELECT SUM(b.Betrag) FROM DebiVerw_Buchungen b WHERE b.RechNr = d.Nummer AND b.KontoEvrovan = 'Zahlungseingang') AS ZahlBetrag,
+        CAST((SELECT MAX(b.Datum) FROM DebiVerw_Buchungen b WHERE b.RechNr = d.Nummer AND b.KontoEvrovan = 'Zahlungseingang') AS datetime) AS ZahlDatum
+    FROM Auftrag_Druckdatum d INNER JOIN Auftrag a ON a.AuftragNr = d.AuftragNr
+    WHERE (ISNULL(@AuftragNr, '') = '' OR d.AuftragNr = @AuftragNr)
+      AND (ISNULL(@KundenNummer, 0) = 0 OR EXISTS (SELECT x.AuftragNr FROM Auftrag_Adr x WHERE x.AuftragNr = d.AuftragNr AND x.Gruppe = 1 AND x.AdrNummer = @KundenNummer))
+      AND ISNULL(d.DruckDatum, ISNULL(a.Datum, @VonDatum)) BETWEEN @VonDatum AND @BisDatum
+      AND (@NurGedruckte = 0 OR d.DruckDatum IS NOT NULL)
+      AND (ISNULL(@JoinMitKISTempTabelle, '') = '' OR EXISTS (SELECT p.AuftragNr FROM Auftrag_Positionen p INNER JOIN KIS_ArtikelAuswahl s
+            ON s.HKZ = p.HKZ AND s.BestellNr = p.BestellNummer WHERE p.AuftragNr = d.AuftragNr AND s.ComputerID = @JoinMitKISTempTabelle AND s.Ausgewählt = 1))
+    ORDER BY d.AuftragNr, d.Status, d.Nummer
+END
+GO
+
+-- 101 deployment list (tpDruckenEinsatzliste, frmGeolocateTermineAuswahl; printed by tpDruckenProvider):
+-- this computer's rows, one per appointment and resource.
+IF OBJECT_ID(N'dbo.pm_EinsatzlisteDrucken') IS NULL
+CREATE TABLE [dbo].[pm_EinsatzlisteDrucken] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] NVARCHAR(100) NOT NULL,
+    [ProjektId] INT NULL, [LfdNr] INT NULL, [RessourceId] INT NULL, [Beschreibung] NVARCHAR(MAX) NULL, [Anfang] DATETIME NULL,
+    [Ende] DATETIME NULL, [ProjektNr] NVARCHAR(50) NULL, [RegieVorgNr] NVARCHAR(50) NULL, [TerminartRot] INT NULL,
+    [TerminartGelb] INT NULL, [TerminartBlau] INT NULL, [Kdnr] INT NULL, [KdSuchName] NVARCHAR(255) NULL, [KdName1] NVARCHAR(255) NULL,
+    [KdName2] NVARCHAR(255) NULL, [KdStraße] NVARCHAR(255) NULL, [KdPLZ] NVARCHAR(255) NULL, [KdOrt] NVARCHAR(255) NULL,
+    [KdTel] NVARCHAR(255) NULL, [KdHandy] NVARCHAR(255) NULL, [KdFahrtzone] INT NULL, [Sachbearbeiter] NVARCHAR(255) NULL,
+    [RegieAbANummer] NVARCHAR(20) NULL, [RegieWatNummer] NVARCHAR(20) NULL)
+GO
+-- TP_GetEinsatzDruckDaten: refills this computer's list with the appointments from @Von to @Bis on
+-- the resources the caller put into #TEMP_RessAuswahl (dropped here, as in TP_CheckFrei), of
+-- appointment type @Terminart and customer travel zone @Fahrtzone (-1: any), project number like
+-- @ProjektNr; returns the list.
+CREATE PROCEDURE [dbo].[TP_GetEinsatzDruckDaten] @Von datetime, @Bis datetime, @Terminart int, @Fahrtzone int, @ProjektNr nvarchar(50),
+    @RechnerId nvarchar(100)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM pm_EinsatzlisteDrucken WHERE RechnerId = @RechnerId
+    INSERT INTO pm_EinsatzlisteDrucken (RechnerId, ProjektId, LfdNr, RessourceId, Beschreibung, Anfang, Ende, ProjektNr, RegieVorgNr,
+        Kdnr, KdSuchName, KdName1, KdName2, [KdStraße], KdPLZ, KdOrt, KdTel, KdHandy, KdFahrtzone, Sachbearbeiter)
+    SELECT @RechnerId, t.ProjektID, t.LfdNr, b.RessourceID, CAST(t.Beschreibung AS nvarchar(max)), t.Anfang, t.Ende, t.ProjektNr, r.VorgangNr_Regie,
+        k.KundenNr, a.SuchName, a.Name1, a.Name2, a.[Straße], a.PLZ, a.Ort, a.Telefon, a.Handy, a.Fahrtzone, t.Sachbearbeiter
+    FROM pm_ProjektTeilaufgaben t
+        INNER JOIN pm_RessourcenBelegung b ON b.ProjektID = t.ProjektID AND b.TeilaufgabeNr = t.LfdNr
+        INNER JOIN #TEMP_RessAuswahl s ON s.RessourceId = b.RessourceID
+        LEFT JOIN pm_TeilaufgabenKundenVerknüpfung k ON k.VorgangNr = t.ProjektID AND k.ProjektLfdNr = t.LfdNr
+        LEFT JOIN Adressen a ON a.Nummer = k.KundenNr AND a.Gruppe = 1
+        LEFT JOIN pm_Termin_Regie_Verknüpfung r ON r.ProjektID = t.ProjektID AND r.LfdNr = t.LfdNr
+    WHERE t.Anfang <= @Bis AND t.Ende >= @Von AND (@Terminart = -1 OR t.ProjektID = @Terminart)
+        AND (@Fahrtzone = -1 OR a.Fahrtzone = @Fahrtzone) AND ISNULL(t.ProjektNr, N'') LIKE @ProjektNr
+    DROP TABLE #TEMP_RessAuswahl
+    SELECT e.ProjektId, e.LfdNr, e.RessourceId, o.Bezeichnung AS Ressource, e.Anfang AS Beginn, e.Ende, e.Beschreibung, e.KdSuchName,
+        e.KdOrt, e.ProjektNr
+    FROM pm_EinsatzlisteDrucken e LEFT JOIN pm_Objekte o ON o.RessourceID = e.RessourceId
+    WHERE e.RechnerId = @RechnerId ORDER BY e.Anfang
+END
+GO
+
+-- 006 KDConnect.KD_Arbeitsaufträge_StapelErzeugenRegieÜbergabe: the batch @RechnerID (the handover
+-- batch) holds the plant of the Regie order @VorgangsNr (KleinteilKopf.AusstattungsNummer) with its
+-- customer and the customer's address fields, as KD_Arbeitsaufträge_StapelErzeugen fills them.
+CREATE PROCEDURE [dbo].[KD_Arbeitsaufträge_StapelErzeugenRegie] @RechnerID nvarchar(50), @VorgangsNr nvarchar(20)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM KD_Temp_AdressenArbeitsaufträge WHERE RechnerID = @RechnerID
+    INSERT INTO KD_Temp_AdressenArbeitsaufträge (RechnerID, Selektiert, [Übergeben], AdrGruppe, AdrNummer, AusstattungsNummer, BaumID, MakroID,
+        AusstattungsBezeichnung, KT_VorgangsNr, KT_AuftragsNr, Suchname, UnterGruppe, Anrede, Name1, Name2, Name3, [Straße], Land, PLZ, Ort,
+        Telefon, Fax, eMail, Website, Briefanrede, [zuHänden], BankName, IBAN, BIC, BLZ, BankKontoNummer, KontoInhaber)
+    SELECT @RechnerID, 1, 0, 1, k.KundenNummer, an.AnlageID, (SELECT MIN(b.BaumID) FROM KD_Baum b WHERE b.Typ = 2 AND b.ObjektID = an.AnlageID),
+        an.MakroID, an.Bezeichnung, k.Nummer, k.AuftragsNummer, a.SuchName, a.UnterGruppe, a.Anrede, a.Name1, a.Name2, a.Name3, a.[Straße], a.Land,
+        a.PLZ, a.Ort, a.Telefon, a.Fax, a.eMail, a.Website, a.Briefanrede, a.[zuHänden], a.BankName, a.IBAN, a.BIC, a.BLZ, a.BankKontoNummer, a.KontoInhaber
+    FROM KleinteilKopf k LEFT JOIN KD_Anlagen an ON an.AnlageID = k.AusstattungsNummer
+        LEFT JOIN Adressen a ON a.Gruppe = 1 AND a.Nummer = k.KundenNummer
+    WHERE k.Nummer = @VorgangsNr
+END
+GO
+
+-- 101 tpVorgabeTermineLoeschen: the bookings from @Von to @Bis of resource @RessourceID and type
+-- @ProjektID (-1: all), only those held in Google's calendar with @NurGoogleTermine, to be ticked
+-- (Auswahl) for deletion on this computer.
+CREATE PROCEDURE [dbo].[TP_GetTerminDatenVonBis] @Von datetime, @Bis datetime, @RessourceID int, @ProjektID int, @NurGoogleTermine bit,
+    @RechnerId nvarchar(100)
+AS
+BEGIN
+    SELECT CAST(0 AS bit) AS Auswahl, t.ProjektID AS ProjektId, t.LfdNr, @RechnerId AS RechnerId, t.Anfang, t.Ende,
+        CAST(t.Beschreibung AS nvarchar(max)) AS Beschreibung, o.Bezeichnung AS Ressource, p.Bezeichnung AS Terminart, a.SuchName AS Kunde
+    FROM pm_ProjektTeilaufgaben t
+        INNER JOIN pm_RessourcenBelegung b ON b.ProjektID = t.ProjektID AND b.TeilaufgabeNr = t.LfdNr
+        LEFT JOIN pm_Objekte o ON o.RessourceID = b.RessourceID
+        LEFT JOIN pm_Projekte p ON p.ProjektID = t.ProjektID
+        LEFT JOIN pm_TeilaufgabenKundenVerknüpfung k ON k.VorgangNr = t.ProjektID AND k.ProjektLfdNr = t.LfdNr
+        LEFT JOIN Adressen a ON a.Nummer = k.KundenNr AND a.Gruppe = 1
+    WHERE t.Anfang <= @Bis AND t.Ende >= @Von AND (@RessourceID = -1 OR b.RessourceID = @RessourceID)
+        AND (@ProjektID = -1 OR t.ProjektID = @ProjektID) AND (@NurGoogleTermine = 0 OR ISNULL(CAST(b.EventID AS nvarchar(255)), N'') <> N'')
+    ORDER BY t.Anfang
+END
+GO
+
+-- 101 tpVorgabeDoppelte: the appointments booked twice (same resource, start, end and text), listed
+-- per computer with Auswahl ticked; the window saves the ticks before TP_DeleteDoppelteTermine.
+IF OBJECT_ID(N'dbo.pm_DoppelteTermineAuswahl') IS NULL
+CREATE TABLE [dbo].[pm_DoppelteTermineAuswahl] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] NVARCHAR(100) NOT NULL,
+    [Auswahl] BIT NOT NULL DEFAULT 1, [ProjektId] INT NOT NULL, [LfdNr] INT NOT NULL, [RessourceId] INT NULL, [Anfang] DATETIME NULL,
+    [Ende] DATETIME NULL, [Beschreibung] NVARCHAR(MAX) NULL, [Ressource] NVARCHAR(255) NULL, [Kunde] NVARCHAR(255) NULL)
+GO
+CREATE PROCEDURE [dbo].[TP_GetDoppelteTermine] @RechnerId nvarchar(100)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM pm_DoppelteTermineAuswahl WHERE RechnerId = @RechnerId
+    INSERT INTO pm_DoppelteTermineAuswahl (RechnerId, Auswahl, ProjektId, LfdNr, RessourceId, Anfang, Ende, Beschreibung, Ressource, Kunde)
+    SELECT @RechnerId, 1, t.ProjektID, t.LfdNr, b.RessourceID, t.Anfang, t.Ende, CAST(t.Beschreibung AS nvarchar(max)), o.Bezeichnung, a.SuchName
+    FROM pm_ProjektTeilaufgaben t
+        INNER JOIN pm_RessourcenBelegung b ON b.ProjektID = t.ProjektID AND b.TeilaufgabeNr = t.LfdNr
+        LEFT JOIN pm_Objekte o ON o.RessourceID = b.RessourceID
+        LEFT JOIN pm_TeilaufgabenKundenVerknüpfung k ON k.VorgangNr = t.ProjektID AND k.ProjektLfdNr = t.LfdNr
+        LEFT JOIN Adressen a ON a.Nummer = k.KundenNr AND a.Gruppe = 1
+    WHERE EXISTS (SELECT 1 FROM pm_ProjektTeilaufgaben t2 INNER JOIN pm_RessourcenBelegung b2 ON b2.ProjektID = t2.ProjektID AND b2.TeilaufgabeNr = t2.LfdNr
+        WHERE b2.RessourceID = b.RessourceID AND t2.Anfang = t.Anfang AND t2.Ende = t.Ende
+            AND ISNULL(CAST(t2.Beschreibung AS nvarchar(max)), N'') = ISNULL(CAST(t.Beschreibung AS nvarchar(max)), N'')
+            AND NOT (t2.ProjektID = t.ProjektID AND t2.LfdNr = t.LfdNr))
+    SELECT ID, Auswahl, ProjektId, LfdNr, RechnerId, Anfang, Ende, Beschreibung, Ressource, Kunde FROM pm_DoppelteTermineAuswahl
+    WHERE RechnerId = @RechnerId ORDER BY Anfang, Ressource, LfdNr
+END
+GO
+-- TP_DeleteDoppelteTermine: deletes the ticked appointments of this computer's list (@LoeschAuswahl 0),
+-- or of each ticked twin only the newer (1) or older (2) ones by LfdNr, as TP_TerminLoeschen does.
+CREATE PROCEDURE [dbo].[TP_DeleteDoppelteTermine] @RechnerId nvarchar(100), @LoeschAuswahl int
+AS
+BEGIN
+    SET NOCOUNT ON
+    CREATE TABLE #TPWeg (ProjektId int, LfdNr int)
+    INSERT INTO #TPWeg (ProjektId, LfdNr) SELECT DISTINCT d.ProjektId, d.LfdNr FROM pm_DoppelteTermineAuswahl d
+    WHERE d.RechnerId = @RechnerId AND d.Auswahl = 1
+        AND (@LoeschAuswahl = 0 OR EXISTS (SELECT 1 FROM pm_DoppelteTermineAuswahl z WHERE z.RechnerId = @RechnerId AND z.RessourceId = d.RessourceId
+            AND z.Anfang = d.Anfang AND z.Ende = d.Ende AND ISNULL(z.Beschreibung, N'') = ISNULL(d.Beschreibung, N'')
+            AND ((@LoeschAuswahl = 1 AND z.LfdNr < d.LfdNr) OR (@LoeschAuswahl = 2 AND z.LfdNr > d.LfdNr))))
+    DELETE FROM pm_RessourcenBelegung WHERE EXISTS (SELECT 1 FROM #TPWeg w WHERE w.ProjektId = pm_RessourcenBelegung.ProjektID AND w.LfdNr = pm_RessourcenBelegung.TeilaufgabeNr)
+    DELETE FROM pm_TeilaufgabenKundenVerknüpfung WHERE EXISTS (SELECT 1 FROM #TPWeg w WHERE w.ProjektId = pm_TeilaufgabenKundenVerknüpfung.VorgangNr AND w.LfdNr = pm_TeilaufgabenKundenVerknüpfung.ProjektLfdNr)
+    DELETE FROM pm_TeilaufgabenMeldungen WHERE EXISTS (SELECT 1 FROM #TPWeg w WHERE w.ProjektId = pm_TeilaufgabenMeldungen.ProjektID AND w.LfdNr = pm_TeilaufgabenMeldungen.LfdNr)
+    DELETE FROM pm_Termin_Regie_Verknüpfung WHERE EXISTS (SELECT 1 FROM #TPWeg w WHERE w.ProjektId = pm_Termin_Regie_Verknüpfung.ProjektID AND w.LfdNr = pm_Termin_Regie_Verknüpfung.LfdNr)
+    DELETE FROM pm_ProjektTeilaufgaben WHERE EXISTS (SELECT 1 FROM #TPWeg w WHERE w.ProjektId = pm_ProjektTeilaufgaben.ProjektID AND w.LfdNr = pm_ProjektTeilaufgaben.LfdNr)
+    DELETE FROM pm_DoppelteTermineAuswahl WHERE RechnerId = @RechnerId
+    DROP TABLE #TPWeg
+END
+GO
+
+-- Travel zones (004 Artikel_Fahrtzone edits them; the scheduler's deployment list filters and prints by them).
+IF OBJECT_ID(N'dbo.Fahrtzone') IS NULL
+CREATE TABLE [dbo].[Fahrtzone] ([Nummer] INT NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(255) NULL)
+GO
+-- 102 goods received against the order lines (typed DataSet BestellWarenEin): each delivery note's
+-- quantity of a line, booked (Gebucht) once confirmed.
+IF OBJECT_ID(N'dbo.BestellWarenEin') IS NULL
+CREATE TABLE BestellWarenEin (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [KopfNummer] nvarchar(255) NOT NULL, [LieferscheinNummer] nvarchar(255) NULL,
+    [LaufendeNummer] int NULL, [Ek] float NULL, [Stueck] float NULL, [LieferDatum] datetime NULL, [ArtikelIdent] int NULL,
+    [Geliefert] bit NULL, [LagerNummer] int NULL, [RestMenge] float NULL, [NochOffen] float NULL, [HKZ] nvarchar(255) NULL,
+    [BestellNummer] nvarchar(255) NULL, [Gebucht] bit NULL, [RechnungsNummer] nvarchar(255) NULL, [ID_Elemente] int NULL)
+GO
+-- Bestellung_LieferscheinUebersicht (clsDaten_BestellWarenEin_LS_Kopf_Uebersicht): the delivery notes
+-- (order number and note number, date, supplier) of the goods received, by the order's project
+-- ("AB ...") or small order ("RG ..."), note number and supplier ("*": all), with
+-- @IN_DatumAuswerten the delivery date in the period, only the booked ones if asked, and with
+-- a line of the article (HKZ, order number) whose delivered quantity compares by @IN_VergleichsOP
+-- with @IN_LieferMenge_Von (-1: none; "=" with an upper bound: from) and stays at most @IN_LieferMenge_Bis (-1: none).
+CREATE PROCEDURE [dbo].[Bestellung_LieferscheinUebersicht] @IN_AB_Nummer nvarchar(255), @IN_LS_Nummer nvarchar(255), @IN_RG_Nummer nvarchar(255),
+    @IN_VonDatum datetime, @IN_BisDatum datetime, @IN_DatumAuswerten bit, @IN_NurBestaetigteLieferungen bit, @IN_Lieferant_HKZ nvarchar(255),
+    @IN_Artikel_HKZ nvarchar(255), @IN_Artikel_BestellNr nvarchar(255), @IN_LieferMenge_Von float, @IN_LieferMenge_Bis float, @IN_VergleichsOP nvarchar(5)
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT k.Nummer, w.LieferscheinNummer, MAX(w.LieferDatum) AS LieferDatum, k.HKZ, k.Name1, k.BestellInfo
+    FROM BestellWarenEin w INNER JOIN BestellKopf k ON k.Nummer = w.KopfNummer
+    WHERE (@IN_AB_Nummer = N'*' OR k.BestellInfo = N'AB ' + @IN_AB_Nummer) AND (@IN_RG_Nummer = N'*' OR k.BestellInfo = N'RG ' + @IN_RG_Nummer)
+      AND ISNULL(w.LieferscheinNummer, N'') LIKE REPLACE(@IN_LS_Nummer, N'*', N'%') AND ISNULL(k.HKZ, N'') LIKE REPLACE(@IN_Lieferant_HKZ, N'*', N'%')
+      AND (@IN_DatumAuswerten = 0 OR (w.LieferDatum >= @IN_VonDatum AND w.LieferDatum < DATEADD(day, 1, @IN_BisDatum)))
+      AND (@IN_NurBestaetigteLieferungen = 0 OR w.Gebucht = 1)
+      AND ISNULL(w.HKZ, N'') LIKE REPLACE(@IN_Artikel_HKZ, N'*', N'%') AND ISNULL(w.BestellNummer, N'') LIKE REPLACE(@IN_Artikel_BestellNr, N'*', N'%')
+      AND (@IN_LieferMenge_Von = -1 OR CASE @IN_VergleichsOP WHEN N'<' THEN CASE WHEN w.Stueck < @IN_LieferMenge_Von THEN 1 END
+           WHEN N'<=' THEN CASE WHEN w.Stueck <= @IN_LieferMenge_Von THEN 1 END WHEN N'>' THEN CASE WHEN w.Stueck > @IN_LieferMenge_Von THEN 1 END
+           WHEN N'>=' THEN CASE WHEN w.Stueck >= @IN_LieferMenge_Von THEN 1 END WHEN N'<>' THEN CASE WHEN w.Stueck <> @IN_LieferMenge_Von THEN 1 END
+           ELSE CASE WHEN w.Stueck = @IN_LieferMenge_Von OR (@IN_LieferMenge_Bis <> -1 AND w.Stueck >= @IN_LieferMenge_Von) THEN 1 END END = 1)
+      AND (@IN_LieferMenge_Bis = -1 OR w.Stueck <= @IN_LieferMenge_Bis)
+    GROUP BY k.Nummer, w.LieferscheinNummer, k.HKZ, k.Name1, k.BestellInfo
+    ORDER BY k.Nummer, w.LieferscheinNummer
+END
+GO
+
+-- 101 scheduler's car park (ParkplatzTermin, tpParkplatz): appointments waiting for a day and a resource.
+IF OBJECT_ID(N'dbo.pm_Parkplatz') IS NULL
+CREATE TABLE [dbo].[pm_Parkplatz] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Anlagedatum] DATETIME NULL DEFAULT (GETDATE()),
+    [Beschreibung] NVARCHAR(MAX) NULL, [RessourceID] INT NULL, [ProjektID] INT NULL, [KundenNr] INT NULL, [ProjektNr] NVARCHAR(50) NULL,
+    [VorgangNr] NVARCHAR(50) NULL, [Sachbearbeiter] NVARCHAR(50) NULL, [Anfang] DATETIME NULL, [Ende] DATETIME NULL, [Ganztägig] BIT NULL,
+    [ZeitraumAktiv] BIT NULL, [Zuständiger] NVARCHAR(50) NULL, [Zeitstempel] ROWVERSION NOT NULL)
+GO
+-- TP_GetParkplatzView (ParkplatzProvider.GetParkplatzView): the parked appointments (Herkunft 'T') and
+-- the order intake's parked orders (KT_AuftragsAnnahme_Park, Herkunft 'A') whose text, customer or
+-- resource is like @Filter and whose person in charge is like @FilterZuständiger.
+CREATE PROCEDURE [dbo].[TP_GetParkplatzView] @Filter nvarchar(255), @FilterZuständiger nvarchar(50)
+AS
+BEGIN
+    SELECT * FROM (
+        SELECT p.ID, N'T' AS Herkunft, CASE WHEN p.ZeitraumAktiv = 1 THEN p.Anfang END AS Beginn, CASE WHEN p.ZeitraumAktiv = 1 THEN p.Ende END AS Ende,
+            p.Beschreibung, a.SuchName AS Kunde, p.KundenNr, a.Name1 AS KundenName, a.[Straße] AS [KundenStraße], a.PLZ AS KundenPLZ, a.Ort AS KundenOrt,
+            o.Bezeichnung AS PersonalArb, p.RessourceID, p.ProjektID, t.Bezeichnung AS Terminart, p.ProjektNr, p.Sachbearbeiter, p.Zuständiger,
+            CAST(NULL AS nvarchar(20)) AS Gewerk, CAST(NULL AS int) AS Status
+        FROM pm_Parkplatz p LEFT JOIN Adressen a ON a.Gruppe = 1 AND a.Nummer = p.KundenNr
+            LEFT JOIN pm_Objekte o ON o.RessourceID = p.RessourceID LEFT JOIN pm_Projekte t ON t.ProjektID = p.ProjektID
+        UNION ALL
+        SELECT k.ID, N'A', NULL, NULL, CAST(k.ArbeitsauftragBemerkung AS nvarchar(max)), k.Suchname, k.KundenNummer, k.B_Name1, k.B_Strasse, k.B_PLZ, k.B_Ort,
+            NULL, -1, k.TerminArtID, t.Bezeichnung, NULL, k.Sachbearbeiter, k.Zuständiger, k.Gewerk, k.Status
+        FROM KT_AuftragsAnnahme_Park k LEFT JOIN pm_Projekte t ON t.ProjektID = k.TerminArtID) v
+    WHERE (ISNULL(v.Beschreibung, N'') LIKE @Filter OR ISNULL(v.Kunde, N'') LIKE @Filter OR ISNULL(v.KundenName, N'') LIKE @Filter
+            OR ISNULL(v.KundenOrt, N'') LIKE @Filter OR ISNULL(v.PersonalArb, N'') LIKE @Filter)
+        AND ISNULL(v.Zuständiger, N'') LIKE @FilterZuständiger
+    ORDER BY v.ID
+END
+GO
+-- The accounting's own accounts that the debtors' and creditors' account combos list beside the
+-- bank accounts (FiBuConnect.FiBuComboSetzen*UndAllg, FiBuKontenZuordnung).
+IF OBJECT_ID(N'dbo.FiBu_Konten') IS NULL
+CREATE TABLE [dbo].[FiBu_Konten] ([Konto] NVARCHAR(50) NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(255) NULL)
+GO
+-- 047 debtors' print lists (DebiVerwDruckAusgangsliste, DebiDruckProvider): the invoices in the
+-- filter for one computer, all ticked, one row each or with @Detialbuchungen one per booking
+-- (its kind, S/H, remark and cost centre). RechnungsTyp 1 open, 2 paid, 3 overpaid, 5 due, else
+-- all; Mahnstufe "%" any; FiBuExportiert 0 not, 1 exported, 2 all; Gutschriften 0 invoices,
+-- 1 credit notes, 2 all; Sicherheit 1 any, 2 guarantee, 3 warranty kept back, 0 not looked at;
+-- MwStOption 1 with, 2 without VAT. Gruppierung holds the value grouped by (1 RechDatum, 2 RechNr,
+-- 3 VorgNr, 4 KdNr, 5 Konto, 6 Gegenkonto, 7 Kostenstelle, 8 Mahnstufe, else KdName).
+IF OBJECT_ID(N'dbo.DebiVerw_TempAuswahl') IS NULL
+CREATE TABLE [dbo].[DebiVerw_TempAuswahl] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] NVARCHAR(100) NOT NULL, [Auswahl] BIT NOT NULL DEFAULT (1),
+    [KdNr] INT NULL, [KdName] NVARCHAR(255) NULL, [KdSuchname] NVARCHAR(255) NULL, [RechNr] NVARCHAR(10) NULL, [VorgNr] NVARCHAR(10) NULL,
+    [RechDatum] DATETIME NULL, [SH] NVARCHAR(1) NULL, [RechBetrag] DECIMAL(18, 2) NULL, [RechBetragNetto] DECIMAL(18, 2) NULL, [UST] FLOAT NULL,
+    [USTBetrag] DECIMAL(18, 2) NULL, [Mahngebühr] DECIMAL(18, 2) NULL, [Mahnstufe] INT NULL, [Mahndatum] DATETIME NULL, [Mahnen] BIT NULL,
+    [ZahlungBisher] DECIMAL(18, 2) NULL, [ZahlDatum] DATETIME NULL, [FälligAm] DATETIME NULL, [Gegenkonto] NVARCHAR(50) NULL,
+    [Konto] NVARCHAR(50) NULL, [Kostenstelle] NVARCHAR(50) NULL, [KST_Buchung] NVARCHAR(50) NULL, [Skonto] DECIMAL(18, 2) NULL,
+    [Minderung] DECIMAL(18, 2) NULL, [Sicherheit/Gew] DECIMAL(18, 2) NULL, [Gutschrift] DECIMAL(18, 2) NULL, [Bürgschaft] DECIMAL(18, 2) NULL,
+    [Fremdleistung] DECIMAL(18, 2) NULL, [Lohn] DECIMAL(18, 2) NULL, [Material] DECIMAL(18, 2) NULL, [Sonderwartung] DECIMAL(18, 2) NULL,
+    [Wartung] DECIMAL(18, 2) NULL, [OPBetrag] DECIMAL(18, 2) NULL, [KontoEvrovan] NVARCHAR(50) NULL, [Bemerkung] NVARCHAR(MAX) NULL,
+    [ExtBemerkung] NVARCHAR(MAX) NULL, [Sachbearbeiter] NVARCHAR(255) NULL, [Zahlungsziel] SMALLINT NULL, [Skontoziel] SMALLINT NULL,
+    [Bankeinzug] BIT NULL, [Rechnungen] NVARCHAR(50) NULL, [GruppiertNach] NVARCHAR(50) NULL, [Gruppierung] NVARCHAR(255) NULL,
+    [GruppierungBemerkung] NVARCHAR(255) NULL)
+GO
+CREATE PROCEDURE [dbo].[GetDebitoren_AllRechnungenGefiltert] @RechnungsTyp int, @Mahnstufe nvarchar(10), @VonKdNr int, @BisKdNr int,
+    @VonKdName nvarchar(255), @BisKdName nvarchar(255), @VonRechNr nvarchar(255), @BisRechNr nvarchar(255), @VonVorgNr nvarchar(255), @BisVorgNr nvarchar(255),
+    @Sachbearbeiter nvarchar(255), @VonRechDatum datetime, @BisRechDatum datetime, @VonZahlDatum datetime, @BisZahlDatum datetime,
+    @VonFaelligDatum datetime, @BisFaelligDatum datetime, @FiBuExportiert int, @Gutschriften int, @VonKonto nvarchar(50), @BisKonto nvarchar(50),
+    @VonKST nvarchar(50), @BisKST nvarchar(50), @VonGegenkonto nvarchar(50), @BisGegenkonto nvarchar(50), @VonUST float, @BisUST float,
+    @Gruppierung int, @Sicherheit int, @Detialbuchungen bit, @MwStOption int, @RechnerId nvarchar(100)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM DebiVerw_TempAuswahl WHERE RechnerId = @RechnerId
+    SELECT l.*, ROUND(l.RechBetrag * 100 / (100 + l.UST), 2) AS RechBetragNetto INTO #Debi FROM (
+        SELECT r.RechNr, r.KdNr, r.VorgNr, r.RechDatum, ISNULL(r.UST, 0) AS UST, r.Konto, r.Kostenstelle, r.Sachbearbeiter, r.Bankeinzug, r.Mahnen,
+            r.ExtBemerkung, r.Zahlungsziel, r.Skontoziel, r.FiBuGebucht, DATEADD(day, ISNULL(r.Zahlungsziel, 0), r.RechDatum) AS FälligAm,
+            (SELECT MIN(a.Name1) FROM Adressen a WHERE a.Nummer = r.KdNr AND a.Gruppe = 1) AS KdName,
+            (SELECT MIN(a.SuchName) FROM Adressen a WHERE a.Nummer = r.KdNr AND a.Gruppe = 1) AS KdSuchname,
+            (SELECT MIN(b.KontoFiBu) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan IN ('Schlussrechnung', 'Abschlagrechnung', 'Gutschrift')) AS Gegenkonto,
+            -(SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan IN ('Schlussrechnung', 'Abschlagrechnung', 'Gutschrift')) AS RechBetrag,
+            -(SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Mahngebühr') AS Mahngebühr,
+            (SELECT COUNT(*) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Mahngebühr' AND b.Betrag <= 0) AS Mahnstufe,
+            (SELECT MAX(b.Datum) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Mahngebühr') AS Mahndatum,
+            (SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Zahlungseingang') AS ZahlungBisher,
+            (SELECT MAX(b.Datum) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Zahlungseingang') AS ZahlDatum,
+            (SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Skonto') AS Skonto,
+            (SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Minderung') AS Minderung,
+            (SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan IN ('Sicherheit', 'Gewährleistung')) AS SicherheitGew,
+            (SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Gewährleistung') AS Gewährleistung,
+            (SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'VerbuchteGutschrift') AS Gutschrift,
+            (SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Bürgschaft') AS Bürgschaft,
+            (SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Fremdleistung') AS Fremdleistung,
+            (SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Lohn') AS Lohn,
+            (SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Material') AS Material,
+            (SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Sonderwartung') AS Sonderwartung,
+            (SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Wartung') AS Wartung,
+            -(SELECT ISNULL(SUM(b.Betrag), 0) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.OPBerechnung = 1) AS OPBetrag
+        FROM DebiVerw_Rechnungen r) l
+    WHERE l.KdNr BETWEEN @VonKdNr AND @BisKdNr
+      AND (@VonKdName = '%' OR l.KdName >= @VonKdName) AND (@BisKdName = '%' OR l.KdName <= @BisKdName)
+      AND (@VonRechNr = '%' OR l.RechNr >= @VonRechNr) AND (@BisRechNr = '%' OR l.RechNr <= @BisRechNr)
+      AND (@VonVorgNr = '%' OR l.VorgNr >= @VonVorgNr) AND (@BisVorgNr = '%' OR l.VorgNr <= @BisVorgNr)
+      AND (ISNULL(@Sachbearbeiter, '%') = '%' OR l.Sachbearbeiter = @Sachbearbeiter)
+      AND (@VonKonto = '%' OR l.Konto >= @VonKonto) AND (@BisKonto = '%' OR l.Konto <= @BisKonto)
+      AND (@VonKST = '%' OR l.Kostenstelle >= @VonKST) AND (@BisKST = '%' OR l.Kostenstelle <= @BisKST)
+      AND (@VonGegenkonto = '%' OR l.Gegenkonto >= @VonGegenkonto) AND (@BisGegenkonto = '%' OR l.Gegenkonto <= @BisGegenkonto)
+      AND l.RechDatum BETWEEN @VonRechDatum AND @BisRechDatum AND l.FälligAm BETWEEN @VonFaelligDatum AND @BisFaelligDatum
+      AND ISNULL(l.ZahlDatum, @VonZahlDatum) BETWEEN @VonZahlDatum AND @BisZahlDatum
+      AND l.UST BETWEEN @VonUST AND @BisUST
+      AND (ISNULL(@Mahnstufe, '%') = '%' OR CAST(l.Mahnstufe AS nvarchar(10)) = @Mahnstufe)
+      AND (@FiBuExportiert NOT IN (0, 1) OR ISNULL(l.FiBuGebucht, 0) = @FiBuExportiert)
+      AND (@Gutschriften NOT IN (0, 1) OR (@Gutschriften = 0 AND l.RechBetrag >= 0) OR (@Gutschriften = 1 AND l.RechBetrag < 0))
+      AND (@Sicherheit NOT IN (1, 2, 3) OR (@Sicherheit = 1 AND (l.SicherheitGew <> 0 OR l.Bürgschaft <> 0)) OR (@Sicherheit = 2 AND l.Bürgschaft <> 0)
+           OR (@Sicherheit = 3 AND l.Gewährleistung <> 0))
+      AND (@MwStOption NOT IN (1, 2) OR (@MwStOption = 1 AND l.UST <> 0) OR (@MwStOption = 2 AND l.UST = 0))
+      AND (@RechnungsTyp NOT IN (1, 2, 3, 5) OR (@RechnungsTyp = 1 AND l.OPBetrag > 0) OR (@RechnungsTyp = 2 AND l.OPBetrag = 0)
+           OR (@RechnungsTyp = 3 AND l.OPBetrag < 0) OR (@RechnungsTyp = 5 AND l.OPBetrag > 0 AND l.FälligAm <= GETDATE()))
+    INSERT INTO DebiVerw_TempAuswahl (RechnerId, Auswahl, KdNr, KdName, KdSuchname, RechNr, VorgNr, RechDatum, SH, RechBetrag, RechBetragNetto, UST, USTBetrag,
+        Mahngebühr, Mahnstufe, Mahndatum, Mahnen, ZahlungBisher, ZahlDatum, FälligAm, Gegenkonto, Konto, Kostenstelle, KST_Buchung, Skonto, Minderung,
+        [Sicherheit/Gew], Gutschrift, Bürgschaft, Fremdleistung, Lohn, Material, Sonderwartung, Wartung, OPBetrag, KontoEvrovan, Bemerkung, ExtBemerkung,
+        Sachbearbeiter, Zahlungsziel, Skontoziel, Bankeinzug, Rechnungen, GruppiertNach, Gruppierung, GruppierungBemerkung)
+    SELECT @RechnerId, 1, d.KdNr, d.KdName, d.KdSuchname, d.RechNr, d.VorgNr, d.RechDatum, CASE WHEN b.Betrag < 0 THEN 'S' WHEN b.Betrag >= 0 THEN 'H' END,
+        d.RechBetrag, d.RechBetragNetto, d.UST, d.RechBetrag - d.RechBetragNetto, d.Mahngebühr, d.Mahnstufe, d.Mahndatum, d.Mahnen, d.ZahlungBisher,
+        CASE WHEN @Detialbuchungen = 1 THEN b.Datum ELSE d.ZahlDatum END, d.FälligAm, d.Gegenkonto, d.Konto, d.Kostenstelle, b.KST, d.Skonto, d.Minderung,
+        d.SicherheitGew, d.Gutschrift, d.Bürgschaft, d.Fremdleistung, d.Lohn, d.Material, d.Sonderwartung, d.Wartung, d.OPBetrag, b.KontoEvrovan, b.Bemerkung,
+        d.ExtBemerkung, d.Sachbearbeiter, d.Zahlungsziel, d.Skontoziel, d.Bankeinzug,
+        CASE @RechnungsTyp WHEN 1 THEN 'offene Rechnungen' WHEN 2 THEN 'bezahlte Rechnungen' WHEN 3 THEN 'überzahlte Rechnungen' WHEN 5 THEN 'fällige Rechnungen' ELSE 'alle Rechnungen' END,
+        CASE @Gruppierung WHEN 1 THEN 'Rechnungsdatum' WHEN 2 THEN 'Rechnungsnummer' WHEN 3 THEN 'Vorgangsnummer' WHEN 4 THEN 'Kundennummer' WHEN 5 THEN 'Konto'
+            WHEN 6 THEN 'Gegenkonto' WHEN 7 THEN 'Kostenstelle' WHEN 8 THEN 'Mahnstufe' ELSE 'Kundenname' END,
+        CASE @Gruppierung WHEN 1 THEN CAST(d.RechDatum AS nvarchar(30)) WHEN 2 THEN d.RechNr WHEN 3 THEN d.VorgNr WHEN 4 THEN CAST(d.KdNr AS nvarchar(20))
+            WHEN 5 THEN d.Konto WHEN 6 THEN d.Gegenkonto WHEN 7 THEN d.Kostenstelle WHEN 8 THEN CAST(d.Mahnstufe AS nvarchar(10)) ELSE d.KdName END,
+        CASE @Gruppierung WHEN 4 THEN d.KdName ELSE '' END
+    FROM #Debi d LEFT JOIN DebiVerw_Buchungen b ON @Detialbuchungen = 1 AND b.RechNr = d.RechNr
+    ORDER BY d.KdNr, d.RechNr
+    DROP TABLE #Debi
+END
+GO

@@ -535,7 +535,7 @@ Public Class DebiVerwStapelverarbeitung
             sqlParam.AddParameter("MandatsDatum", SqlDbType.VarChar, UtilDate.NZ(rows.Item("MandatsDatum")))
             sqlParam.AddParameter("Lastschriftsequenz", SqlDbType.VarChar, UtilString.NZLeft(rows.Item("Lastschriftsequenz"), 10))
 
-            sqlParam.AddParameter("AuftrKontoID", SqlDbType.Int, lngFibuSachkontoBankID)
+            sqlParam.AddParameter("AuftrKontoID", SqlDbType.Int, CStr(lngFibuSachkontoBankID))
 
             ' The cent part is cut out of the amount's text form: the digits after the comma are
             ' kept, a single digit is padded with "0", and longer tails are cut to two. For
@@ -564,8 +564,8 @@ Public Class DebiVerwStapelverarbeitung
             sqlParam.AddParameter("Verwendg3", SqlDbType.VarChar, UtilString.Left(Debitor.GetVerwendungszweck(Debitor.DebiVerwendungszweck.Verwendungszweck3, strRechnungsNr, lngKDNr, Debitor.DebiVerwendungszweck.Verwendungszweck3), 86))
             sqlParam.AddParameter("Währung", SqlDbType.VarChar, UtilString.Left(Waehrung.GetHauswaehrung.GetWKZID(1), 1))
             sqlParam.AddParameter("RechNr", SqlDbType.VarChar, UtilString.NZ(rows.Item("RechNr")))
-            sqlParam.AddParameter("KundNummer", SqlDbType.Int, UtilInt.NZ(rows.Item("KdNr")))
-            sqlParam.AddParameter("Gruppe", SqlDbType.Int, 1)
+            sqlParam.AddParameter("KundNummer", SqlDbType.Int, CStr(UtilInt.NZ(rows.Item("KdNr"))))
+            sqlParam.AddParameter("Gruppe", SqlDbType.Int, "1")
 
             Dim dRechBetrag As Double = UtilDouble.NZ(rows.Item("RechBetrag"))
             Dim dSkontoSatz As Double = 0
@@ -637,7 +637,7 @@ Public Class DebiVerwStapelverarbeitung
             Dim sqlParam As EvrovanSqlCommandBuilder = New EvrovanSqlCommandBuilder
             sqlParam.SetTable("DebiVerw_MahnungDrucken_Auswahl")
             sqlParam.AddParameter("RechnerId", SqlDbType.VarChar, DebiConnect.SqlConnector.GetSqlComputerId)
-            sqlParam.AddParameter("KdNr", SqlDbType.Int, UtilInt.NZ(rows.Item("KdNr")))
+            sqlParam.AddParameter("KdNr", SqlDbType.Int, CStr(UtilInt.NZ(rows.Item("KdNr"))))
             sqlParam.AddParameter("KdName", SqlDbType.VarChar, UtilString.NZ(rows.Item("KdName")))
             sqlParam.AddParameter("RechNr", SqlDbType.VarChar, UtilString.NZ(rows.Item("RechNr")))
             sqlParam.AddParameter("VorgNr", SqlDbType.VarChar, UtilString.NZ(rows.Item("VorgNr")))
@@ -661,7 +661,7 @@ Public Class DebiVerwStapelverarbeitung
                 End If
             End If
             sqlParam.AddParameter("Mahngebühren", SqlDbType.Decimal, UtilString.ReplaceKomma(dMahnGebuehr))
-            sqlParam.AddParameter("Mahnstufe", SqlDbType.Int, iMahnStufe)
+            sqlParam.AddParameter("Mahnstufe", SqlDbType.Int, CStr(iMahnStufe))
             sqlParam.AddParameter("Mahnkosten_Gebührbetrag", SqlDbType.Decimal, UtilString.ReplaceKomma(tempDebitor.Betrag_Gebühren))
             sqlParam.AddParameter("Mahnkosten_Verzugszinsbetrag", SqlDbType.Decimal, UtilString.ReplaceKomma(tempDebitor.Betrag_Verzugszins))
             sqlParam.AddParameter("MahnDatum", SqlDbType.VarChar, DateTime.Today)

@@ -894,7 +894,7 @@ Public Class Debitor
         SSQLB = New Basis.Datenbank.EvrovanSqlCommandBuilder
         SSQLB.SetTable("DebiVerw_MahnungDrucken_Auswahl")
         SSQLB.AddParameter("RechnerId", SqlDbType.VarChar, DebiConnect.SqlConnector.GetSqlComputerId)
-        SSQLB.AddParameter("KdNr", SqlDbType.Int, Me.KdNr)
+        SSQLB.AddParameter("KdNr", SqlDbType.Int, CStr(Me.KdNr))
         SSQLB.AddParameter("KdName", SqlDbType.VarChar, Datentypen.UtilString.NZ(Adr.SuchName))
         SSQLB.AddParameter("RechNr", SqlDbType.VarChar, Me.RechNr)
         SSQLB.AddParameter("VorgNr", SqlDbType.VarChar, Datentypen.UtilString.NZ(Me.VorgNr))
@@ -917,7 +917,7 @@ Public Class Debitor
             End If
         End If
         SSQLB.AddParameter("Mahngebühren", SqlDbType.Decimal, Datentypen.UtilString.ReplaceKomma(MahngebührGesamt))
-        SSQLB.AddParameter("Mahnstufe", SqlDbType.Int, Mahnstufe)
+        SSQLB.AddParameter("Mahnstufe", SqlDbType.Int, CStr(Mahnstufe))
         SSQLB.AddParameter("Mahnkosten_Gebührbetrag", SqlDbType.Decimal, Datentypen.UtilString.ReplaceKomma(Mahnkosten.Betrag_Gebühren))
         SSQLB.AddParameter("Mahnkosten_Verzugszinsbetrag", SqlDbType.Decimal, Datentypen.UtilString.ReplaceKomma(Mahnkosten.Betrag_Verzugszins))
         SSQLB.AddParameter("MahnDatum", SqlDbType.DateTime, Date.Today.ToShortDateString)

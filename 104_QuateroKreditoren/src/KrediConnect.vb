@@ -72,7 +72,7 @@ Public Class KrediConnect
         Cmd.Parameters.AddWithValue("@VonSkontoDatum", Filter.VonSkontoDatum)
         Cmd.Parameters.AddWithValue("@BisFälligDatum", Filter.BisFälligDatum)
         Cmd.ExecuteNonQuery()
-        Return Auswahl("KrediVerw_TempRechnungAuswahl")
+        Return Auswahl("KrediVerw_Temp_RechnungAuswahlErweitert")
     End Function
 
     ''' <summary>

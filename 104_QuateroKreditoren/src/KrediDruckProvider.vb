@@ -57,7 +57,7 @@ Public Class KrediDruckProvider
         Dim cmd As SqlClient.SqlCommand = KrediConnect.SqlConnector.CreateSqlCommand()
         ' The grouping type and direction are spliced into ORDER BY, so only a plain SQL type and
         ' ASC/DESC get through.
-        cmd.CommandText = "SELECT * FROM KrediVerw_TempRechnungAuswahl WHERE RechnerId=@RechnerID AND Auswahl=1" &
+        cmd.CommandText = "SELECT * FROM KrediVerw_Temp_RechnungAuswahlErweitert WHERE RechnerId=@RechnerID AND Auswahl=1" &
             " ORDER BY CONVERT(" & PruefeDatentyp(GruppierungsTyp) & ", Gruppierung) " & PruefeSortierrichtung(Sortierrichtung) & ", RechDatum, RechNr"
         cmd.Parameters.AddWithValue("@RechnerID", KrediConnect.SqlConnector.GetSqlComputerId())
         Return Drucken(Typ, Name, Vorschau, DruckVorlage, Spezifizierung & If(UtilString.IsStringLeer(EingrenzText), "", "  " & EingrenzText), KrediConnect.SqlConnector.GetData(cmd))

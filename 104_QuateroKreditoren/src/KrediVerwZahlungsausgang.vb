@@ -547,7 +547,7 @@ Public Class KrediVerwZahlungsausgang
             ssql.AddParameter("AuftrIBAN", SqlDbType.VarChar, UtilString.Left(UtilString.NZ(txtIBAN.Text), 34))
             ssql.AddParameter("AuftrBIC", SqlDbType.VarChar, UtilString.Left(UtilString.NZ(txtBIC.Text), 11))
             ssql.AddParameter("GläubigerID", SqlDbType.VarChar, UtilString.Left(UtilString.NZ(GläubigerID), 35))
-            ssql.AddParameter("AuftrKontoID", SqlDbType.Int, AuftrKontoID)
+            ssql.AddParameter("AuftrKontoID", SqlDbType.Int, CStr(AuftrKontoID))
 
             ' The amount is rounded to cents once, so BetragEUR, BetragEURCent and ZahlBetrag all
             ' come from the same value.
@@ -618,7 +618,7 @@ Public Class KrediVerwZahlungsausgang
             ssql.AddParameter("Währung", SqlDbType.VarChar, UtilString.Left(CStr(Waehrung.GetWaehrung(UtilString.NZ(Row("Druckwährung"), "EUR")).GetWKZID(1)), 1))
             ssql.AddParameter("RechNr", SqlDbType.VarChar, UtilString.NZ(Row("RechNr")))
             ssql.AddParameter("LiefNummer", SqlDbType.Int, CStr(CInt(UtilInt.NZ(Row("LiefNr")))))
-            ssql.AddParameter("Gruppe", SqlDbType.Int, 1)
+            ssql.AddParameter("Gruppe", SqlDbType.Int, "1")
             ssql.AddParameter("SkontoSatz", SqlDbType.Float, strSkontoProz)
             ssql.AddParameter("SkontoBetrag", SqlDbType.Float, SkontoBetrag)
             ssql.AddParameter("RechBetrag", SqlDbType.Float, UtilDouble.NZ(Row("RechBetrag")))

@@ -28,7 +28,7 @@ Public Class BestellungTests
         timer.Start()
         Dim VorgangNr, LfdNr As Integer
         Try
-            ArtikelBestellungen.BestelleArtikel(Ident, 70001, 3, VorgangNr, LfdNr, MAKürzel:="AB")
+            ArtikelBestellungen.BestelleArtikel(Ident, 70001, 3, VorgangNr, LfdNr, Abholername:="Kunz", MAKürzel:="AB")
         Finally
             timer.Dispose()
         End Try
@@ -39,7 +39,7 @@ Public Class BestellungTests
         Assert.Equal("42|AO", VorgangNr & "|" & Vorgang.Status)
         Assert.Equal(VorgangNr, Vorgang.VorgangNr)
         Dim Pos = Vorgang.Bestellpositionen.Single()
-        Assert.Equal("1|1|3|AB|70001|Testbuch", String.Join("|", LfdNr, Pos.LfdNr, Pos.Menge, Pos.UnserZeichen, Pos.UrLieferantNr, Pos.Artikel.Bezeichnung))
+        Assert.Equal("1|1|3|AB|70001|Testbuch|Kunz", String.Join("|", LfdNr, Pos.LfdNr, Pos.Menge, Pos.UnserZeichen, Pos.UrLieferantNr, Pos.Artikel.Bezeichnung, Pos.Abholername))
     End Sub
 End Class
 

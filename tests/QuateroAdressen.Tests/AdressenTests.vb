@@ -135,4 +135,47 @@ Public Class AdressenTests
         Assert.Equal(adr.Nummer, AdrConnect.AdrTelefonNrSuchen("07319 61234", AdrGruppe.Kunde).Nummer)
         Assert.Null(AdrConnect.AdrTelefonNrSuchen("07319 61234", AdrGruppe.Personal))
     End Sub
+    <Fact>
+    Public Sub KopieErhaeltNeueNummerMitTelefonUndNotizen()
+        Dim alt As New Adresse With {.Gruppe = AdrGruppe.Kunde}
+        Assert.True(alt.AnlegenLeerSatz())
+        alt.SuchName = "Vorlage"
+        alt.Name1 = "Vorlage GmbH"
+        alt.Speichern()
+        SqlConnect.RunSql("INSERT INTO Telefon (AdrNummer, AdrGruppe, ZeilenNr, Bezeichnung, Telefon) VALUES (" & alt.Nummer & ", 1, 1, 'Büro', '0731 1')")
+        SqlConnect.RunSql("INSERT INTO AdressenLogbuch (AdrGruppe, AdrNummer, Bemerkung) VALUES (1, " & alt.Nummer & ", 'angerufen')")
+
+        Dim kopie As New Adresse(alt.Nummer, AdrGruppe.Kunde)
+        Assert.True(kopie.Kopieren())
+        Assert.NotEqual(alt.Nummer, kopie.Nummer)
+        kopie.Nachlesen()
+        Assert.Equal("Vorlage GmbH", kopie.Name1)
+        Assert.Equal("0731 1|angerufen", SqlConnect.GetOneValue("SELECT Telefon FROM Telefon WHERE AdrGruppe=1 AND AdrNummer=" & kopie.Nummer) & "|" &
+                     SqlConnect.GetOneValue("SELECT Bemerkung FROM AdressenLogbuch WHERE AdrGruppe=1 AND AdrNummer=" & kopie.Nummer))
+    End Sub
+
+    <Fact>
+    Public Sub StapelListetDieAdressenImBereichUndSpeichertDieAuswahl()
+        For Each s In {"STAPEL A", "STAPEL B", "STAPELN", "STAPLER"}
+            Dim adr As New Adresse With {.Gruppe = AdrGruppe.Kunde}
+            Assert.True(adr.AnlegenLeerSatz())
+            adr.SuchName = s
+            adr.Ort = If(s = "STAPEL B", "Ulm", "Bonn")
+            adr.Speichern()
+        Next
+        ' "STAPEL" to "STAPEL" takes each search name that begins with it; the field criterion narrows further.
+        Dim filter As New AdrEingrFilter With {.SuchnameVon = "STAPEL", .SuchnameBis = "STAPEL"}
+        Dim stapel = AdrConnect.DatenSucheStapel(filter, False)
+        Assert.Equal({"STAPEL A", "STAPEL B", "STAPELN"}, stapel.DataTable.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("SuchName"))).OrderBy(Function(x) x))
+        Assert.True(stapel.DataTable.Rows.Cast(Of DataRow).All(Function(r) CBool(r("Auswahl"))))
+        stapel.DataTable.Rows(0)("Auswahl") = False
+        stapel.SaveChanges()
+        Dim RechnerId = AdrConnect.SqlConnector.GetSqlComputerId()
+        Assert.Equal(2, CInt(SqlConnect.GetOneValue("SELECT COUNT(*) FROM AdrAuswahlStapel WHERE Auswahl=1 AND RechnerId='" & RechnerId & "'")))
+
+        filter.Selektion = New Allgemein.AdrEingrenzFilterFeldEingrenzung With {.FilterFeldName = "Ort", .FilterVergleich = Allgemein.AdrEingrenzFilterVergleichOption.Gleich, .FilterVergleichMit = "Ulm"}
+        stapel = AdrConnect.DatenSucheStapel(filter, True)
+        Assert.Equal("STAPEL B", CStr(stapel.DataTable.Rows.Cast(Of DataRow).Single()("SuchName")))
+        Assert.False(CBool(stapel.DataTable.Rows(0)("Auswahl")))
+    End Sub
 End Class

@@ -40,14 +40,15 @@ Public Class ProgrammTests
         RegistryStr.SaveSetting(RegistrySection.Pfade, "ODBC_Connect", ConnectVorher)
     End Sub
 
-    ''' <summary>Runs the action; each modal box it opens is recorded (type: caption) and closed.</summary>
-    Friend Shared Function Boxen(aktion As Action) As List(Of String)
+    ''' <summary>Runs the action; each modal box it opens is recorded (type: caption), closed and kept in geschlossen.</summary>
+    Friend Shared Function Boxen(aktion As Action, Optional geschlossen As List(Of Form) = Nothing) As List(Of String)
         Dim gesehen As New List(Of String)
         Using timer As New System.Windows.Forms.Timer With {.Interval = 50}
             AddHandler timer.Tick, Sub()
                                        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
                                            gesehen.Add(f.GetType().Name & ": " & f.Text)
                                            f.Close()
+                                           geschlossen?.Add(f)
                                        Next
                                    End Sub
             timer.Start()
@@ -121,6 +122,19 @@ Public Class ProgrammTests
         Dim offen = Application.OpenForms.Cast(Of Form)().Select(Function(f) f.GetType().Name).ToList()
         Assert.Equal(3, offen.Where(Function(n) n = "VorgabeMainForm").Count())
         Assert.Contains("frmRegistrierung", offen)
+
+        ' Log off: the login is closed unanswered, so is the hint that asks for it again; the menus
+        ' are loaded again, the module bar from System_Hauptmenü (its first button takes the first row).
+        Assert.Equal({"frmAnmeldung: Anmeldung", "EvrovanMsgBox: Hinweis"}, Boxen(Sub() Menue("btnAbmelden")))
+        Assert.Contains("Hauptmenü", Kinder())
+        Assert.Equal("Adressen", Haupt.Controls.OfType(Of ToolStrip)().SelectMany(Function(t) Punkte(t.Items)).Single(Function(i) i.Name = "ToolStripButton32").Text)
+        ' The form designer opens as a dialog, its tree's images named; it is disposed here, as its
+        ' splitter's warnings (the designer gave it no registry key) need a window thread.
+        Dim Dialoge As New List(Of Form)
+        Assert.Equal({"frmFormgestaltung: quatero - Druckausgabe Einstellungen"}, Boxen(Sub() Menue("mItem_Formularassistent"), Dialoge))
+        Dim Baum = CType(Dialoge.Single().Controls.Find("AuswahlTree", True).Single(), TreeView)
+        Assert.Equal("Exportieren", Baum.ImageList.Images.Keys(16))
+        Boxen(Sub() Dialoge.Single().Dispose())
     End Sub
 
     <Fact>

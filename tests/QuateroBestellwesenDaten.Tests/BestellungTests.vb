@@ -80,4 +80,51 @@ Public Class BestellungTests
         Assert.Equal("P700000001", kopf.Rows.Single().Nummer)
     End Sub
 
+    <Fact>
+    Public Sub SucheUndDrucklisteFindenDieBestellungen()
+        With NeuerKopf("Frei_0101", "GHS", "FREI").Rows(0)
+            .Name1 = "Sanitär Groß"
+            .Speichern()
+        End With
+        NeuerKopf("Frei_0102", "GHT", "FREI")
+        Dim elemente As New clsDaten_BestellElemente With {.KopfNummer = "Frei_0102"}
+        elemente.Neu()
+        elemente.Rows(0).BestellNummer = "R-815"
+        elemente.Rows(0).Speichern()
+
+        ' The search by a term of the name, then by the order number of a line.
+        Dim liste As New clsDaten_BestellKopf_Anzeige With {.SuchBegriff = "groß"}
+        liste.Get_Bestellungen()
+        Assert.Equal("Frei_0101", liste.Rows.Single().Nummer)
+        liste = New clsDaten_BestellKopf_Anzeige With {.Artikel_Bestellnr = "R-8*"}
+        liste.Get_Bestellungen()
+        Assert.Equal("Frei_0102", liste.Rows.Single().Nummer)
+
+        ' The print list by supplier range.
+        liste = New clsDaten_BestellKopf_Anzeige With {.Von_Lieferant_HKZ = "GHS", .Bis_Lieferant_HKZ = "GHS"}
+        liste.Get_Bestellungen_DruckVorschau()
+        Assert.Equal("Frei_0101", liste.Rows.Single().Nummer)
+    End Sub
+
+    <Fact>
+    Public Sub NeueArtikelzeilenZaehlenLaufendeUndPositionsnummerWeiter()
+        NeuerKopf("Frei_0201", "GH1", "FREI")
+        Dim elemente As New clsDaten_BestellElemente With {.KopfNummer = "Frei_0201"}
+        Dim erste = elemente.AddArtikel()
+        Dim zweite = elemente.AddArtikel()
+        Assert.Equal({"1 0001", "2 0002"}, {erste.LaufendeNummer & " " & erste.PositionsNummer, zweite.LaufendeNummer & " " & zweite.PositionsNummer})
+        elemente.Get_Bestellungen_Elemente()
+        Assert.Equal(2, elemente.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub LieferscheinUebersichtZeigtDieGebuchtenLieferscheineEinesProjekts()
+        NeuerKopf("P900000001", "GH1", "AB P9")
+        Quatero.Basis.Datenbank.SqlConnect.RunSql("INSERT INTO BestellWarenEin (KopfNummer, LieferscheinNummer, Stueck, HKZ, BestellNummer, Gebucht) VALUES " &
+                                                  "('P900000001', 'LS-1', 5, 'GH1', '4711', 1), ('P900000001', 'LS-2', 1, 'GH1', '4711', 0)")
+        Dim liste As New clsDaten_BestellWarenEin_LS_Kopf_Uebersicht(Nothing) With {.AB_Nummer = "P9", .NurBestaetigte = True}
+        liste.Get_LieferscheineFürUebersicht()
+        Assert.Equal("P900000001 LS-1", liste.Rows.Single().Nummer & " " & liste.Rows.Single().LieferscheinNummer)
+    End Sub
+
 End Class

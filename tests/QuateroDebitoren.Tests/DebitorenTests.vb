@@ -70,6 +70,77 @@ Public Class DebitorenTests
         Assert.True(maxErreicht)
     End Sub
 
+    <Fact>
+    Public Sub DieOffenePostenListeUndDieSucheFindenDieRechnungenDesKunden()
+        Rechnung("R-300", 10300, 500)
+        Rechnung("R-301", 10301, 80).BuchungEintragen(DebitorEvrovanKonto.Zahlungseingang, 80, "1200", #2/1/2026#, "")
+        ' Debiuebersicht's list with the open invoices of the customers found by name.
+        Dim liste = DebiConnect.GetDebitoren_OPListe(New DebiGetOPFilter("Kunde 103", True) With {.Art = DebiRechArt.Offen})
+        Assert.Equal({"R-300"}, liste.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("RechNr"))))
+        Assert.Equal({500D, 500D}, {CDec(liste.Rows(0)("RechBetrag")), CDec(liste.Rows(0)("OPBetrag"))})
+        ' DebiSuche finds both, the paid one with nothing open.
+        Dim treffer = DebiConnect.Debitoren_Suche(New DebiGetOPFilter("Kunde 103", True)).Rows.Cast(Of DataRow)
+        Assert.Equal({"R-300:500", "R-301:0"}, treffer.Select(Function(r) CStr(r("RechNr")) & ":" & CDec(r("OPBetrag")).ToString("0")))
+    End Sub
+
+    <Fact>
+    Public Sub DerMahnlaufBereitetDieMahnungVorUndBuchtDieMahnstufe()
+        Sql("DELETE FROM DebiVerw_Mahnung_Einstellung")
+        Sql("INSERT INTO DebiVerw_Mahnung_Einstellung (Mahnstufe, Karenztage, Gebuehren, Zinsen) VALUES (1, 10, 5, 0)")
+        Dim d = Rechnung("R-400", 10400, 300)
+        Dim filter As New DebiFilter With {.VonKdNr = 10400, .BisKdNr = 10400}
+        Dim liste = DebiConnect.GetDebitoren_ZahlungGefiltert(filter, True)
+        liste.DataTable.Rows(0)("Auswahl") = True
+        liste.SaveChanges()
+        ' As the batch's "print dunning letters" prepares the letters, then books them once printed.
+        Dim meldungen As New List(Of String)
+        Using timer As New Timer With {.Interval = 100}
+            AddHandler timer.Tick, Sub()
+                                       For Each dlg In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.Modal).ToList()
+                                           meldungen.Add(dlg.Text & ": " & String.Join(" ", dlg.Controls.Cast(Of Control).Select(Function(c) c.Text)))
+                                           dlg.Close()
+                                       Next
+                                   End Sub
+            timer.Start()
+            Using stapel As New DebiVerwStapelverarbeitung(filter, False)
+                Dim aufbereiten = GetType(DebiVerwStapelverarbeitung).GetMethod("DatenAufbereiten_MahnungDrucken", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Assert.True(CBool(aufbereiten.Invoke(stapel, Nothing)))
+            End Using
+        End Using
+        Assert.Empty(meldungen)
+        Dim brief = DebiConnect.SqlConnector.GetData("SELECT KdNr, Mahnstufe, Mahngebühren FROM DebiVerw_MahnungDrucken_Auswahl WHERE RechNr='R-400'").Rows(0)
+        Assert.Equal({10400D, 1D, 5D}, {CDec(brief("KdNr")), CDec(brief("Mahnstufe")), CDec(brief("Mahngebühren"))})
+        Assert.True(DebiConnect.Debitoren_MahnungenBuchen("8400", #3/1/2026#))
+        Assert.Equal({1, 305}, {d.GetDebitorMahnstufe(), CInt(d.GetOPBetrag())})
+        ' Booking the same letters again raises nothing.
+        DebiConnect.Debitoren_MahnungenBuchen("8400", #3/1/2026#)
+        Assert.Equal(1, d.GetDebitorMahnstufe())
+    End Sub
+
+    <Fact>
+    Public Sub EineGutschriftWirdAufDieRechnungVerbucht()
+        Dim rech = Rechnung("R-500", 10500, 400)
+        Dim gs As New Debitor("G-500")
+        Sql("INSERT INTO DebiVerw_Rechnungen (RechNr, KdNr, VorgNr, RechDatum) VALUES ('G-500', 10500, 'G-500', '2026-01-06')")
+        gs.Nachlesen()
+        gs.BuchungEintragen(DebitorEvrovanKonto.Gutschrift, 150, "8400", #1/6/2026#, "")
+        Assert.Equal({"G-500"}, DebiConnect.GetDebitoren_GutschriftenAuswahl(DebiVerwGutschriftenAuswahlOption.OffeneGutschriften, "10500").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("GsNr"))))
+        Assert.True(DebiConnect.Debitoren_Gutschrift_Verbuchen("G-500", "R-500"))
+        Assert.Equal({250, 0}, {CInt(rech.GetOPBetrag()), CInt(gs.GetOPBetrag())})
+        Assert.Empty(DebiConnect.GetDebitoren_GutschriftenAuswahl(DebiVerwGutschriftenAuswahlOption.OffeneGutschriften, "10500").Rows)
+    End Sub
+
+    <Fact>
+    Public Sub DieAusgangslisteZeigtDieOffeneRechnung()
+        Rechnung("R-600", 10600, 1190)
+        Rechnung("R-601", 10601, 100).BuchungEintragen(DebitorEvrovanKonto.Zahlungseingang, 100, "1200", #2/1/2026#, "")
+        ' As the print list's window loads it: only the open invoices.
+        Dim filter As New DebiFilter With {.VonKdNr = 10600, .BisKdNr = 10601, .RechnungsArt = DebiRechArt.Offen}
+        Dim zeile = DebiConnect.GetDebitoren_AllRechnungenGefiltert(filter).DataTable.Rows.Cast(Of DataRow).Single()
+        Assert.Equal("R-600", CStr(zeile("RechNr")))
+        Assert.Equal({1190D, 1190D}, {CDec(zeile("RechBetrag")), CDec(zeile("OPBetrag"))})
+    End Sub
+
 End Class
 
 ''' <summary>One SQL Server stand-in for all test classes.</summary>

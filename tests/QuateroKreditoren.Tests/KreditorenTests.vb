@@ -157,6 +157,38 @@ Public Class KreditorenTests
         Assert.True(gs.IsGutschrift())
     End Sub
 
+    <Fact>
+    Public Sub DieEingangslisteZeigtDieOffeneGebuchteRechnung()
+        Lieferant(70060, "Maler Mohr")
+        Rechnung("ER-60", 70060, 238)
+        Rechnung("ER-61", 70060, 100).BuchungEintragen(KreditorEvrovanKonto.Zahlungsausgang, 100, "1200", Date.Today, "")
+        ' As the print list's window loads it: only open invoices, grouped by invoice date.
+        Dim filter As New KrediFilter With {.VonLiefNr = 70060, .BisLiefNr = 70060, .RechnungsArt = KrediRechArt.offen}
+        Dim zeile = KrediConnect.GetKreditoren_AllRechnungenGefiltert(filter).DataTable.Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"ER-60", "Maler Mohr"}, {CStr(zeile("RechNr")), CStr(zeile("LiefName"))})
+        Assert.Equal({238D, 200D, 38D, 238D}, {CDec(zeile("RechBetrag")), CDec(zeile("RechBetragNetto")), CDec(zeile("USTBetrag")), CDec(zeile("OPBetrag"))})
+        ' The print counts the ticked rows of this computer.
+        Assert.Equal(1, CInt(SqlConnect.GetOneValue("SELECT COUNT(*) FROM KrediVerw_Temp_RechnungAuswahlErweitert WHERE RechnerId='" & SqlConnect.GetSqlComputerId() & "' AND Auswahl=1")))
+    End Sub
+
+    <Fact>
+    Public Sub EineGutschriftWirdAufDieRechnungVerbuchtUndZurückgenommen()
+        Lieferant(70070, "Glas Gerber")
+        Dim rech = Rechnung("ER-70", 70070, 300)
+        Dim gs = Rechnung("GS-70", 70070, -50, art:=KreditorEvrovanKonto.Gutschrift)
+        ' As KrediVerwGutschriftAuswahl does: list the open credits, tick one with its amount, book.
+        Dim auswahl = KrediConnect.GetKreditoren_GutschriftenZumVerbuchen(70070, "ER-70", Date.Today)
+        Dim zeile = auswahl.DataTable.Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"GS-70", "50"}, {CStr(zeile("GsNr")), CDec(zeile("GsBetrag")).ToString("0")})
+        zeile("Auswahl") = True
+        zeile("VerbuchBetrag") = 50
+        auswahl.SaveChanges()
+        Assert.True(KrediConnect.Kreditoren_GutschriftenAuswahl_Verbuchen())
+        Assert.Equal({250.0, 0.0}, {rech.GetOPBetrag(), gs.GetOPBetrag()})
+        Assert.True(KrediConnect.Kreditoren_GutschriftAusbuchen("ER-70", "GS-70", 70070, 50))
+        Assert.Equal({300.0, -50.0}, {rech.GetOPBetrag(), gs.GetOPBetrag()})
+    End Sub
+
 End Class
 
 ''' <summary>One SQL Server stand-in for all test classes.</summary>

@@ -74,4 +74,13 @@ Public Class KISDebitorTests
         Dim kreditor = KISConnect.GetKreditoren(lieferant).Single()
         Assert.Equal({238.0, 38.0}, {kreditor.BetragBrutto, kreditor.GetOPBetrag()})
     End Sub
+
+    <Fact>
+    Public Sub AKISDebtorsTotalsAndBookings()
+        Rechnung("K-20", 505) : Buchen("K-20", 505, DebitorEvrovanKonto.Schlussrechnung, 595) : Buchen("K-20", 505, DebitorEvrovanKonto.Zahlungseingang, 95)
+        Dim debitor = KISConnect.GetDebitoren(New Adresse(505, AdrGruppe.Kunde)).Single()
+        Dim summen = debitor.GetSummen().Rows(0)
+        Assert.Equal({595D, 95D}, {CDec(summen("RechBetrag_SR")), CDec(summen("Zahlung"))})
+        Assert.Equal({"595 S", "95 H"}, debitor.GetBuchungen().Rows.Cast(Of DataRow).Select(Function(r) CDec(r("Betrag")).ToString("0") & " " & CStr(r("S/H"))))
+    End Sub
 End Class

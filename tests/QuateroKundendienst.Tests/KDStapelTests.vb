@@ -5,7 +5,7 @@ Imports Xunit
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-''' <summary>Plants, their due dates and the service batch, through the batch window of KDMain.</summary>
+''' <summary>Plants, their due dates and the service batch, through the batch window of KDMain; the service searches.</summary>
 Public Class KDStapelTests
     Implements IClassFixture(Of ServerFixture)
 
@@ -74,6 +74,48 @@ Public Class KDStapelTests
         Quatero.Kundendienst.KDConnect.KD_Arbeitsaufträge_StapelErzeugen(KDStapelProvider.KDStapelVerwendung.Eingrenzung, KDStapelProvider.KDStapelFilterTyp.WartungsRechnungenNachFälligkeit,
                                                     KDStapelProvider.KDStapelFilterFälligTyp.NurRechnung, filter, False, KDStapelProvider.KDStapelErstellenOption.TabelleStapel)
         Assert.Equal({rechnung.Nummer}, nummern())
+    End Sub
+
+    <Fact>
+    Public Sub DieSucheFindetDieAnlageEinesKunden()
+        Dim adr = AnlageMitFälligkeit("Sonnenhof", New KDFälligkeit With {.Bezeichnung = "Wartung", .Fälligkeit = #5/1/2026#, .Intervall = 5, .Wartung = True})
+        Dim ohne As New Adresse With {.Gruppe = AdrGruppe.Kunde}
+        Assert.True(ohne.AnlegenLeerSatz())
+        ohne.SuchName = "Sonnenhof Ohne"
+        ohne.Speichern()
+
+        ' One hit with a plant: the search returns it without opening its dialog.
+        Dim anlage = KDAnlage.Suchen("Sonnenhof Therme", -1)
+        Assert.Equal({"Sonnenhof Therme", CStr(adr.Nummer)}, {anlage.Bezeichnung, CStr(anlage.AnlageAdresse.Nummer)})
+
+        Dim alle = Quatero.Kundendienst.Allgemein.KDConnect.DatenSuche("Sonnenhof", -1, AdrConnect.AdrSuchFelderOption.NummerUndSuchname)
+        Assert.Equal({adr.Nummer, ohne.Nummer}, alle.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("AdrNummer"))).OrderBy(Function(n) n))
+        Dim mitAnlage = Quatero.Kundendienst.Allgemein.KDConnect.DatenSuche("Sonnenhof", -1, AdrConnect.AdrSuchFelderOption.NummerUndSuchname, True)
+        Assert.Equal({anlage.AnlageID}, mitAnlage.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("AnlageID"))))
+    End Sub
+
+    <Fact>
+    Public Sub DieDetailsucheFindetEineFälligkeitImBaum()
+        Dim adr = AnlageMitFälligkeit("Lindenweg", New KDFälligkeit With {.Bezeichnung = "Abgasmessung", .Fälligkeit = #6/1/2026#, .Intervall = 5, .Wartung = True})
+
+        Dim treffer = Quatero.Kundendienst.KDConnect.KD_SucheDetail("Lindenweg Abgas", Quatero.Kundendienst.KDConnect.KDSucheDetailBaumTyp.Fälligkeit, -1)
+        Dim zeile = treffer.Rows.Cast(Of DataRow).Single()
+        Assert.Equal(adr.Nummer, CInt(zeile("KdNr")))
+        ' The row names the due-date node under the plant's node.
+        Assert.Equal(CInt(zeile("AnlageBaumID")), CInt(Quatero.Kundendienst.Allgemein.KDConnect.SqlConnector.GetOneValue("SELECT ParentID FROM KD_Baum WHERE BaumID=" & CInt(zeile("TypBaumID")))))
+        Assert.Empty(Quatero.Kundendienst.KDConnect.KD_SucheDetail("Lindenweg Abgas", Quatero.Kundendienst.KDConnect.KDSucheDetailBaumTyp.Anlage, -1).Rows)
+        Assert.Empty(Quatero.Kundendienst.KDConnect.KD_SucheDetail("Lindenweg", Quatero.Kundendienst.KDConnect.KDSucheDetailBaumTyp.Anlage, 2).Rows)
+    End Sub
+
+    <Fact>
+    Public Sub DerÜbergabestapelHältDieAnlageDesRegieauftrags()
+        Dim adr = AnlageMitFälligkeit("Regie Anlage", New KDFälligkeit With {.Bezeichnung = "Wartung", .Fälligkeit = #7/1/2026#, .Intervall = 5, .Wartung = True})
+        Dim anlageID = KDAnlage.Suchen("Regie Anlage Therme", -1).AnlageID
+        Quatero.Kundendienst.Allgemein.KDConnect.SqlConnector.RunSql("INSERT INTO KleinteilKopf (Nummer, Art, KundenNummer, AusstattungsNummer) VALUES ('V26000101', 5, " & adr.Nummer & ", " & anlageID & ")")
+
+        Assert.True(Quatero.Kundendienst.KDConnect.KD_Arbeitsaufträge_StapelErzeugenRegieÜbergabe("V26000101"))
+        Dim zeile = Quatero.Kundendienst.KDConnect.KD_GetArbeitsaufträgeStapel(KDStapelProvider.KDStapelErstellenOption.TabelleÜbergabe).DataTable.Rows.Cast(Of DataRow).Single()
+        Assert.Equal({CStr(adr.Nummer), "Regie Anlage Therme"}, {CStr(zeile("KdNr")), CStr(zeile("Ausstattung"))})
     End Sub
 
 End Class

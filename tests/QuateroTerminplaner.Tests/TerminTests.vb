@@ -102,4 +102,131 @@ Public Class TerminTests
         Assert.False(tpErinnerung.CheckFälligeErinnerungen())
     End Sub
 
+    <Fact>
+    Public Sub AnAppointmentIsShownInTheWeekAndMonthViewsOfItsDays()
+        SqlConnect.RunSql("INSERT INTO Adressen (Nummer, Gruppe, SuchName, Name1, Ort) VALUES (4712, 1, 'KRAUSE', 'Eva Krause', 'Fulda')")
+        Dim RessId = Monteur(37, "Beck")
+        Dim Tm As New tpTermin With {.Anfang = #3/25/2026 2:00:00 PM#, .Ende = #3/25/2026 4:00:00 PM#, .Dauer = 2, .RessourceId = RessId,
+                                     .ProjektId = 1, .Beschreibung = "Kessel reinigen", .KdNr = 4712}
+        Tm.LfdNr = Tm.NeueLfdNr
+        Assert.True(Tm.TerminAnlegen(Nothing, {tpObjekt.GetObjekt(RessId)}, Nothing))
+
+        Dim Planer = tpMain.Create()
+        Planer.Show()
+        Planer.ShowWeek(#3/23/2026#)
+        Dim Woche = Planer.GetKalender().Termine.Single(Function(t) t.LfdNr = Tm.LfdNr)
+        Planer.Close()
+        Assert.Equal({"Kessel reinigen", "KRAUSE", "Fulda", CStr(RessId)}, {Woche.Beschreibung, Woche.KdName, Woche.KdOrt, CStr(Woche.RessourceId)})
+        Assert.DoesNotContain(tpConnect.GetWochenTermine(tpObjekttypId.Monteur, 0, #3/30/2026#, #4/5/2026#), Function(t) t.LfdNr = Tm.LfdNr)
+        Assert.Contains(tpConnect.GetMonatsTermine(tpObjekttypId.Monteur, 0, #3/9/2026#), Function(t) t.LfdNr = Tm.LfdNr)
+        Assert.DoesNotContain(tpConnect.GetMonatsTermine(tpObjekttypId.Monteur, 0, #4/9/2026#), Function(t) t.LfdNr = Tm.LfdNr)
+        Assert.Equal("KRAUSE", tpConnect.GetTermin(Tm.ProjektId, Tm.LfdNr).KdName)
+    End Sub
+
+    <Fact>
+    Public Sub AnOverlapIsFoundOnlyOnTheSameResourceAndNotWithItself()
+        Dim RessA = Monteur(38, "Adler")
+        Dim RessB = Monteur(39, "Bauer")
+        Dim Belegt = Termin(#3/26/2026 9:00:00 AM#, 2, RessA, {tpObjekt.GetObjekt(RessA)})
+        Dim Neu As New tpTermin With {.Anfang = #3/26/2026 10:00:00 AM#, .Ende = #3/26/2026 12:00:00 PM#, .ProjektId = 1}
+        Assert.False(Neu.CheckFrei({tpObjekt.GetObjekt(RessA)}))
+        Assert.True(Neu.CheckFrei({tpObjekt.GetObjekt(RessB)}))
+        Neu.Anfang = #3/26/2026 11:00:00 AM#   ' starts when the other one ends
+        Assert.True(Neu.CheckFrei({tpObjekt.GetObjekt(RessA)}))
+        Assert.True(Belegt.CheckFrei({tpObjekt.GetObjekt(RessA)}, False, True))
+    End Sub
+
+    <Fact>
+    Public Sub TheSearchWindowFindsAnAppointmentByTextAndCustomer()
+        SqlConnect.RunSql("INSERT INTO Adressen (Nummer, Gruppe, SuchName, Name1, Ort) VALUES (4713, 1, 'WOLF', 'Jan Wolf', 'Hanau')")
+        Dim RessId = Monteur(40, "Kern")
+        Dim Tm As New tpTermin With {.Anfang = Date.Today.AddDays(7).AddHours(10), .Ende = Date.Today.AddDays(7).AddHours(12), .Dauer = 2,
+                                     .RessourceId = RessId, .ProjektId = 1, .Beschreibung = "Dachrinne prüfen", .KdNr = 4713}
+        Tm.LfdNr = Tm.NeueLfdNr
+        Assert.True(Tm.TerminAnlegen(Nothing, {tpObjekt.GetObjekt(RessId)}, Nothing))
+
+        Quatero.Basis.Registry.RegistryStr.SaveSetting(Quatero.Basis.Registry.RegistrySection.Suche, "Suche_SuchDatumAuswahl", "Nächste Woche")
+        Using Suche As New tpSuche
+            Suche.Show()
+            Dim Treffer = Function(Wort As String)
+                              CType(Suche.Controls.Find("txtSuchwort", True)(0), TextBox).Text = Wort
+                              CType(Suche.Controls.Find("btnSuchen", True)(0), Button).PerformClick()
+                              Return CType(Suche.Controls.Find("grdSuche", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).
+                                  Where(Function(r) Not r.IsNewRow).Select(Function(r) CInt(r.Cells("LfdNr").Value)).ToList()
+                          End Function
+            Assert.Contains(Tm.LfdNr, Treffer("Dachrinne Hanau"))
+            Assert.DoesNotContain(Tm.LfdNr, Treffer("Dachrinne Fulda"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ADeletedAppointmentLeavesTheDayWithItsCustomerLink()
+        SqlConnect.RunSql("INSERT INTO Adressen (Nummer, Gruppe, SuchName, Name1) VALUES (4714, 1, 'FUCHS', 'Ina Fuchs')")
+        Dim RessId = Monteur(41, "Engel")
+        Dim Tm As New tpTermin With {.Anfang = #3/27/2026 8:00:00 AM#, .Ende = #3/27/2026 9:00:00 AM#, .Dauer = 1, .RessourceId = RessId,
+                                     .ProjektId = 1, .Beschreibung = "Zähler tauschen", .KdNr = 4714}
+        Tm.LfdNr = Tm.NeueLfdNr
+        Assert.True(Tm.TerminAnlegen(Nothing, {tpObjekt.GetObjekt(RessId)}, Nothing))
+
+        Assert.True(Tm.TerminLoeschen(False))
+        Assert.DoesNotContain(tpConnect.GetTagesTermine(tpObjekttypId.Monteur, 0, #3/27/2026#), Function(t) t.LfdNr = Tm.LfdNr)
+        Assert.Null(tpConnect.GetTermin(Tm.ProjektId, Tm.LfdNr))
+        Assert.Equal(0, SqlConnect.GetData("SELECT * FROM pm_TeilaufgabenKundenVerknüpfung WHERE ProjektLfdNr=" & Tm.LfdNr).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub TheDeleteWindowOffersTodaysAppointments()
+        Dim RessId = Monteur(43, "Winter")
+        Dim Tm = Termin(Date.Today.AddHours(7), 1, RessId, {tpObjekt.GetObjekt(RessId)})
+        Using Fenster As New tpVorgabeTermineLoeschen   ' today to tomorrow, all resources and types
+            Fenster.Show()
+            Dim Zeile = CType(Fenster.Controls.Find("grdAuswahl", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).Single(Function(r) Not r.IsNewRow AndAlso CInt(r.Cells("LfdNr").Value) = Tm.LfdNr)
+            Assert.Equal("Winter", CStr(Zeile.Cells("Ressource").Value))
+            Assert.False(CBool(Zeile.Cells("Auswahl").Value))   ' nothing is ticked for deletion yet
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OfTwinAppointmentsTheNewerOneIsDeleted()
+        Dim RessId = Monteur(44, "Zwilling")
+        Dim Älter = Termin(#3/30/2026 8:00:00 AM#, 1, RessId, {tpObjekt.GetObjekt(RessId)})
+        Dim Neuer = Termin(#3/30/2026 8:00:00 AM#, 1, RessId, {tpObjekt.GetObjekt(RessId)})
+        Using Fenster As New tpVorgabeDoppelte
+            Fenster.Show()
+            Dim Liste = Function() CType(Fenster.Controls.Find("grdAuswahl", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).
+                            Where(Function(r) Not r.IsNewRow).Select(Function(r) CInt(r.Cells("LfdNr").Value)).ToList()
+            Assert.Equal({Älter.LfdNr, Neuer.LfdNr}, Liste().Where(Function(n) n = Älter.LfdNr OrElse n = Neuer.LfdNr).OrderBy(Function(n) n))
+
+            Dim Ja As New System.Windows.Forms.Timer With {.Interval = 50}   ' answers the question before deleting
+            AddHandler Ja.Tick, Sub()
+                                    For Each Frage In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso f.Modal).ToList()
+                                        Dim Knopf = Frage.Controls.Find("btnJa", True).FirstOrDefault()
+                                        If Knopf IsNot Nothing Then CType(Knopf, Button).PerformClick() Else Frage.Close()
+                                    Next
+                                End Sub
+            Ja.Start()
+            CType(Fenster.Controls.Find("btnNeuereLoeschen", True)(0), Button).PerformClick()
+            Ja.Dispose()
+            Assert.Empty(Liste())
+        End Using
+        Dim Tag = tpConnect.GetTagesTermine(tpObjekttypId.Monteur, 0, #3/30/2026#).Where(Function(t) t.RessourceId = RessId).Select(Function(t) t.LfdNr)
+        Assert.Equal({Älter.LfdNr}, Tag)
+    End Sub
+
+    <Fact>
+    Public Sub AParkedAppointmentIsListedAndLeavesTheParkWhenDroppedOnADay()
+        SqlConnect.RunSql("INSERT INTO Adressen (Nummer, Gruppe, SuchName, Name1) VALUES (4715, 1, 'HAHN', 'Olaf Hahn')")
+        Dim RessId = Monteur(45, "Lenz")
+        Call New ParkplatzTermin With {.Beschreibung = "Rohrbruch orten", .KundenNr = 4715, .ProjektID = 1}.Anlegen()
+        Dim Zeile = ParkplatzProvider.GetParkplatzView("Rohrbruch", False).Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"T", "HAHN"}, {CStr(Zeile("Herkunft")), CStr(Zeile("Kunde"))})
+        Assert.Empty(ParkplatzProvider.GetParkplatzView("Dachrinne", False).Rows)
+
+        Dim Geparkt As New ParkplatzTermin(CInt(Zeile("ID")))
+        Geparkt.Nachlesen()
+        Assert.True(ParkplatzProvider.ParkTerminVerarbeiten(Geparkt, #3/31/2026 10:00:00 AM#, RessId))
+        Assert.Contains(tpConnect.GetTagesTermine(tpObjekttypId.Monteur, 0, #3/31/2026#), Function(t) t.KdNr = 4715 AndAlso t.RessourceId = RessId)
+        Assert.Empty(ParkplatzProvider.GetParkplatzView("Rohrbruch", False).Rows)
+    End Sub
+
 End Class

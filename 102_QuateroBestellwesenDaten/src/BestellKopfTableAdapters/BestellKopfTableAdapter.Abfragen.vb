@@ -80,17 +80,17 @@ Namespace BestellKopfTableAdapters
         Private Shared ReadOnly DruckParameter As String() = {"@Von_Nummer", "@Bis_Nummer", "@BestellStatus", "@Art", "@Von_Lieferant_HKZ", "@Bis_Lieferant_HKZ", "@MitDatum", "@VonDatum", "@BisDatum"}
 
         Public Function GetBestellungen_Fuer_DruckenVorschau(ByVal Von_Nummer As String, ByVal Bis_Nummer As String, ByVal BestellStatus As Integer, ByVal Art As Integer, ByVal Von_Lieferant_HKZ As String, ByVal Bis_Lieferant_HKZ As String, ByVal MitDatum As Boolean, ByVal VonDatum As Date, ByVal BisDatum As Date, ByVal MitEk As Boolean) As DataTable
-            Return Prozedur(New DataTable, "Get_Bestellungen_Fuer_DruckenVorschau", DruckParameter.Concat({"@MitEk"}).ToArray,
+            Return Prozedur(New BestellKopf.BestellKopfDataTable, "Get_Bestellungen_Fuer_DruckenVorschau", DruckParameter.Concat({"@MitEk"}).ToArray,
                             {Von_Nummer, Bis_Nummer, BestellStatus, Art, Von_Lieferant_HKZ, Bis_Lieferant_HKZ, MitDatum, VonDatum, BisDatum, MitEk})
         End Function
 
         Public Function Get_Bestellungen_Fuer_DruckenVorschau_FinanzPlanung(ByVal Von_Nummer As String, ByVal Bis_Nummer As String, ByVal BestellStatus As Integer, ByVal Art As Integer, ByVal Von_Lieferant_HKZ As String, ByVal Bis_Lieferant_HKZ As String, ByVal MitDatum As Boolean, ByVal VonDatum As Date, ByVal BisDatum As Date, ByVal MitEk As Boolean) As DataTable
-            Return Prozedur(New DataTable, "Get_Bestellungen_Fuer_DruckenVorschau_FinanzPlanung", DruckParameter.Concat({"@MitEk"}).ToArray,
+            Return Prozedur(New BestellKopf.BestellKopfDataTable, "Get_Bestellungen_Fuer_DruckenVorschau_FinanzPlanung", DruckParameter.Concat({"@MitEk"}).ToArray,
                             {Von_Nummer, Bis_Nummer, BestellStatus, Art, Von_Lieferant_HKZ, Bis_Lieferant_HKZ, MitDatum, VonDatum, BisDatum, MitEk})
         End Function
 
         Public Function Get_Bestellungen_Fuer_DruckenVorschau_Überwachung(ByVal Von_Nummer As String, ByVal Bis_Nummer As String, ByVal BestellStatus As Integer, ByVal Art As Integer, ByVal Von_Lieferant_HKZ As String, ByVal Bis_Lieferant_HKZ As String, ByVal MitDatum As Boolean, ByVal VonDatum As Date, ByVal BisDatum As Date, ByVal NurAbrufAuftrag As Boolean, ByVal AnzahlTageVorTermin As Integer, ByVal MitEk As Boolean) As DataTable
-            Return Prozedur(New DataTable, "Get_Bestellungen_Fuer_DruckenVorschau_Überwachung", DruckParameter.Concat({"@NurAbrufAuftrag", "@AnzahlTageVorTermin", "@MitEk"}).ToArray,
+            Return Prozedur(New BestellKopf.BestellKopfDataTable, "Get_Bestellungen_Fuer_DruckenVorschau_Überwachung", DruckParameter.Concat({"@NurAbrufAuftrag", "@AnzahlTageVorTermin", "@MitEk"}).ToArray,
                             {Von_Nummer, Bis_Nummer, BestellStatus, Art, Von_Lieferant_HKZ, Bis_Lieferant_HKZ, MitDatum, VonDatum, BisDatum, NurAbrufAuftrag, AnzahlTageVorTermin, MitEk})
         End Function
 

@@ -213,7 +213,7 @@ Public Class ArtikelBestellungen
 
 
             If Not Abholername = "" Then
-                rwdetail.Abholername = Left(Abholername, rwdetail.Item("Abholername").Size)
+                rwdetail.Abholername = If(ltDetail.AbholernameColumn.MaxLength > 0, Left(Abholername, ltDetail.AbholernameColumn.MaxLength), Abholername)
             End If
 
             rwdetail.UrLieferantNr = LieferantNr
