@@ -10,13 +10,13 @@ Imports Quatero.Projektauftrag.Datenzugriff
 
 Namespace Global.Quatero.Projektauftrag.PosBearbeitung
 
-    Friend Module Fenster
+    Public Module Fenster
 
         ''' <summary>
         ''' Puts Inhalt above an OK and a cancel button into W; OK closes W with DialogResult True, or
         ''' runs the command OkBefehl of W's DataContext when given.
         ''' </summary>
-        Friend Sub Aufbauen(ByVal W As Window, ByVal Titel As String, ByVal Inhalt As UIElement, Optional ByVal OkBefehl As String = Nothing)
+        Public Sub Aufbauen(ByVal W As Window, ByVal Titel As String, ByVal Inhalt As UIElement, Optional ByVal OkBefehl As String = Nothing)
             Dim dp As New DockPanel With {.Margin = New Thickness(8)}
             Dim leiste As New StackPanel With {.Orientation = Orientation.Horizontal, .HorizontalAlignment = HorizontalAlignment.Right}
             Dim ok As New Button With {.Content = "OK", .IsDefault = True, .Width = 90, .Margin = New Thickness(4)}

@@ -65,6 +65,27 @@ Public Class AccessAufrufeTests
         Assert.Equal(1, Gutschriften("P-11"))
     End Sub
 
+    ''' <summary>
+    ''' The service class of the positions program, called as its server calls it for the front
+    ''' end's AuftragFuerKundeAnlegen. Under Mono neither the program (WPF) nor an in-process host
+    ''' will do: Mono's WCF leaves a completed TransactionScope on the threads that open hosts and
+    ''' channels, which breaks every later connection there. The window that follows the order and
+    ''' the positions taken from ArtikelUGS (022's position classes) need WPF as well.
+    ''' </summary>
+    <Fact>
+    Public Sub AnOrderIsCreatedForTheCustomer()
+        Quatero.Basis.App.ProgPfad.DatenPfad = IO.Path.GetTempPath()   ' as the front end hands it on (/dp=): the number ranges' lock file stands there
+        SqlConnect.RunSql("INSERT INTO Adressen (Gruppe, Nummer, SuchName, Name1) VALUES (1, 4711, 'Schulz', 'Schulz GmbH')")
+        Dim AuftragNr = New Quatero.Projektauftrag.PosBearbeitung.MainServiceProvider().ProjektauftragAnlegen(4711, Status.StatusAuftragBestätigung, False, 4713, 0, 4712)
+        Assert.NotEqual("", AuftragNr)
+
+        Dim Auftrag = SqlConnect.OpenDataset("SELECT * FROM Auftrag INNER JOIN Projekte ON ProjektNr = AuftragNr WHERE AuftragNr = '" & AuftragNr & "'").Tables(0).Rows(0)
+        Assert.Equal({"Schulz", "4711", "4712", "4713", CStr(Status.StatusAuftragBestätigung)},
+                     {Auftrag!KundenSuchName, CStr(Auftrag!AdrKunde), CStr(Auftrag!AdrAuftragAnschrift), CStr(Auftrag!AdrBetreiber), CStr(Auftrag!Status)})
+        ' The next order takes the next number of the project order range.
+        Assert.Equal(CStr(CInt(AuftragNr) + 1), New Quatero.Projektauftrag.PosBearbeitung.MainServiceProvider().ProjektauftragAnlegen(4711, Status.StatusAngebot, False, 0, 0, 0))
+    End Sub
+
     <Fact>
     Public Sub AREBFormulaIsEvaluatedWithItsNumbersAsDecimals()
         SqlConnect.RunSql("INSERT INTO Anreden (Anrede) VALUES ('Herr')")
