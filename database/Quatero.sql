@@ -5429,27 +5429,6 @@ CREATE TABLE [dbo].[KrediVerw_VerbuchteGutschriften] (
     [LiefNr] INT NOT NULL, [Betrag] DECIMAL(18, 2) NOT NULL, [Datum] DATETIME NULL,
     CONSTRAINT [PK_KrediVerw_VerbuchteGutschriften] PRIMARY KEY ([ID]))
 GO
-IF OBJECT_ID(N'dbo.KrediVerw_TempAuswahl') IS NULL
-CREATE TABLE [dbo].[KrediVerw_TempAuswahl] (
-    [ID] INT IDENTITY(1,1) NOT NULL, [RechnerId] NVARCHAR(100) NOT NULL, [Auswahl] BIT NOT NULL DEFAULT (0),
-    [RechNr] NVARCHAR(255) NOT NULL, [LiefNr] INT NOT NULL, [LiefName] NVARCHAR(255) NULL, [BelegNr] NVARCHAR(255) NULL,
-    [RechDatum] DATETIME NULL, [ValutaDatum] DATETIME NULL, [FälligAm] DATETIME NULL, [SkontoBis] DATETIME NULL,
-    [RechBetrag] DECIMAL(18, 2) NULL, [OPBetrag] DECIMAL(18, 2) NULL, [OffeneGutschrift] DECIMAL(18, 2) NULL,
-    [Zahlbetrag] DECIMAL(18, 2) NULL, [Skonto] DECIMAL(18, 2) NULL, [Minderung] DECIMAL(18, 2) NULL,
-    [DrkWährung] NVARCHAR(10) NULL, [Bankeinzug] BIT NULL, [ZahlungGesperrt] BIT NULL, [Konto] NVARCHAR(50) NULL,
-    CONSTRAINT [PK_KrediVerw_TempAuswahl] PRIMARY KEY ([ID]))
-GO
-IF OBJECT_ID(N'dbo.KrediVerw_TempRechnungAuswahl') IS NULL
-CREATE TABLE [dbo].[KrediVerw_TempRechnungAuswahl] (
-    [ID] INT IDENTITY(1,1) NOT NULL, [RechnerId] NVARCHAR(100) NOT NULL, [Auswahl] BIT NOT NULL DEFAULT (1),
-    [RechNr] NVARCHAR(255) NOT NULL, [LiefNr] INT NOT NULL, [LiefName] NVARCHAR(255) NULL, [BelegNr] NVARCHAR(255) NULL,
-    [RechDatum] DATETIME NULL, [ValutaDatum] DATETIME NULL, [ZahlDatum] DATETIME NULL, [RechBetrag] DECIMAL(18, 2) NULL,
-    [Zahlung] DECIMAL(18, 2) NULL, [Skonto] DECIMAL(18, 2) NULL, [Minderung] DECIMAL(18, 2) NULL, [OPBetrag] DECIMAL(18, 2) NULL,
-    [UST] DECIMAL(5, 2) NULL, [Konto] NVARCHAR(50) NULL, [GegenKonto] NVARCHAR(50) NULL, [Kostenstelle] NVARCHAR(50) NULL,
-    [Kommission] NVARCHAR(255) NULL, [Sachbearbeiter] NVARCHAR(255) NULL, [KontoEvrovan] NVARCHAR(50) NULL,
-    [Gruppierung] NVARCHAR(255) NULL,
-    CONSTRAINT [PK_KrediVerw_TempRechnungAuswahl] PRIMARY KEY ([ID]))
-GO
 IF OBJECT_ID(N'dbo.KrediVerw_TempGsAuswahl') IS NULL
 CREATE TABLE [dbo].[KrediVerw_TempGsAuswahl] (
     [ID] INT IDENTITY(1,1) NOT NULL, [RechnerId] NVARCHAR(100) NOT NULL, [Auswahl] BIT NOT NULL DEFAULT (0),
@@ -5519,14 +5498,15 @@ CREATE PROCEDURE [dbo].[GetKreditoren_ZahlungGefiltert] @VonLiefNr int, @BisLief
 AS
 BEGIN
     SET NOCOUNT ON
-    DELETE FROM KrediVerw_TempAuswahl WHERE RechnerId = @RechnerId
-    INSERT INTO KrediVerw_TempAuswahl (RechnerId, Auswahl, RechNr, LiefNr, LiefName, BelegNr, RechDatum, ValutaDatum, FälligAm, SkontoBis,
-        RechBetrag, OPBetrag, OffeneGutschrift, Zahlbetrag, Skonto, Minderung, DrkWährung, Bankeinzug, ZahlungGesperrt, Konto)
+    DELETE FROM KrediVerw_Temp_RechnungAuswahlErweitert WHERE RechnerId = @RechnerId
+    INSERT INTO KrediVerw_Temp_RechnungAuswahlErweitert (RechnerId, Auswahl, RechNr, LiefNr, LiefName, BelegNr, RechDatum, ValutaDatum, FälligAm, SkontoBis,
+        RechBetrag, OPBetrag, OPBetragOhneSkontoV, OffeneGutschrift, Zahlbetrag, Skonto, SkontoVorschlag, Minderung, DrkWährung, Druckwährung, Bankeinzug, ZahlungGesperrt, Konto)
     SELECT @RechnerId, 0, l.RechNr, l.LiefNr, l.LiefName, l.BelegNr, l.RechDatum, l.ValutaDatum, DATEADD(day, l.ZahlZiel, l.ValutaDatum),
-        DATEADD(day, l.SkontoZiel, l.ValutaDatum), l.RechBetrag, l.OPBetrag, 0,
+        DATEADD(day, l.SkontoZiel, l.ValutaDatum), l.RechBetrag, l.OPBetrag, l.OPBetrag, 0,
         l.OPBetrag - CASE WHEN DATEADD(day, l.SkontoZiel, l.ValutaDatum) >= @ZahlDatum THEN ROUND(l.RechBetrag * ISNULL(l.SkontoSatz, 0) / 100, 2) ELSE 0 END,
         CASE WHEN DATEADD(day, l.SkontoZiel, l.ValutaDatum) >= @ZahlDatum THEN ROUND(l.RechBetrag * ISNULL(l.SkontoSatz, 0) / 100, 2) ELSE 0 END,
-        0, l.Druckwährung, l.Bankeinzug, ISNULL(l.ZahlungGesperrt, 0), l.Konto
+        CASE WHEN DATEADD(day, l.SkontoZiel, l.ValutaDatum) >= @ZahlDatum THEN ROUND(l.RechBetrag * ISNULL(l.SkontoSatz, 0) / 100, 2) ELSE 0 END,
+        0, l.Druckwährung, l.Druckwährung, l.Bankeinzug, ISNULL(l.ZahlungGesperrt, 0), l.Konto
     FROM (SELECT r.*, (SELECT MIN(a.Name1) FROM Adressen a WHERE a.Nummer = r.LiefNr AND a.Gruppe = 3) AS LiefName,
             -(SELECT ISNULL(SUM(b.Betrag), 0) FROM KrediVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.LiefNr = r.LiefNr AND b.KontoEvrovan IN ('Eingangsrechnung', 'KPL', 'VER')) AS RechBetrag,
             -(SELECT ISNULL(SUM(b.Betrag), 0) FROM KrediVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.LiefNr = r.LiefNr AND b.OPBerechnung = 1 AND ISNULL(b.Tag, '') <> 'SkontoVorschlag') AS OPBetrag
@@ -5555,16 +5535,16 @@ BEGIN
     SET NOCOUNT ON
     INSERT INTO KrediVerw_Buchungen (RechNr, LiefNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
     SELECT RechNr, LiefNr, 'NO_Vorg', @ZahlDatum, Zahlbetrag, @ZahlGegenKonto, 'Zahlungsausgang', @Konto, 1, 0
-    FROM KrediVerw_TempAuswahl WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(Zahlbetrag, 0) <> 0
+    FROM KrediVerw_Temp_RechnungAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(Zahlbetrag, 0) <> 0
     INSERT INTO KrediVerw_Buchungen (RechNr, LiefNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
     SELECT RechNr, LiefNr, 'NO_Vorg', @ZahlDatum, Skonto, @SkontoGegenKonto, 'Skonto', @Konto, 1, 0
-    FROM KrediVerw_TempAuswahl WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(Skonto, 0) <> 0
+    FROM KrediVerw_Temp_RechnungAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(Skonto, 0) <> 0
     INSERT INTO KrediVerw_Buchungen (RechNr, LiefNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
     SELECT RechNr, LiefNr, 'NO_Vorg', @ZahlDatum, Minderung, @MinderungGegenKonto, 'Minderung', @Konto, 1, 0
-    FROM KrediVerw_TempAuswahl WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(Minderung, 0) <> 0
+    FROM KrediVerw_Temp_RechnungAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(Minderung, 0) <> 0
     DELETE FROM KrediVerw_Buchungen WHERE Tag = 'SkontoVorschlag'
-      AND EXISTS (SELECT ID FROM KrediVerw_TempAuswahl t WHERE t.RechnerId = @RechnerId AND t.Auswahl = 1 AND t.RechNr = KrediVerw_Buchungen.RechNr AND t.LiefNr = KrediVerw_Buchungen.LiefNr)
-    DELETE FROM KrediVerw_TempAuswahl WHERE RechnerId = @RechnerId AND Auswahl = 1
+      AND EXISTS (SELECT ID FROM KrediVerw_Temp_RechnungAuswahlErweitert t WHERE t.RechnerId = @RechnerId AND t.Auswahl = 1 AND t.RechNr = KrediVerw_Buchungen.RechNr AND t.LiefNr = KrediVerw_Buchungen.LiefNr)
+    DELETE FROM KrediVerw_Temp_RechnungAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1
 END
 GO
 
@@ -6470,7 +6450,7 @@ BEGIN
 END
 GO
 -- 006 KDSuchenGross (KDConnect.KD_SucheDetail): the tree elements of type @BaumTyp (-1 all of
--- address 1, plant 2, due date 4) whose text with their customer's and plant's names is like each
+-- address 1, plant 2, due date 4, contract 5, positions 6) whose text with their customer's and plant's names is like each
 -- pattern, only below plants of macro @FilterMakroID unless -1. TypBaumID is the element's node.
 CREATE PROCEDURE [dbo].[KD_SucheDetail] @SuchBegriff nvarchar(255), @SuchBegriff2 nvarchar(255), @SuchBegriff3 nvarchar(255), @BaumTyp int = -1,
     @FilterMakroID int = -1
@@ -6483,14 +6463,17 @@ BEGIN
         SELECT b.BaumID, b.Typ, b.ObjektID, u.AdrNummer, CASE WHEN b.Typ = 2 THEN b.BaumID ELSE u.AnlageBaumID END
         FROM KD_Baum b INNER JOIN Unter u ON b.ParentID = u.BaumID WHERE b.Typ <> 1)
     SELECT ROW_NUMBER() OVER (ORDER BY s.KdNr, s.TypBaumID) AS SortID, s.* FROM (
-        SELECT CASE u.Typ WHEN 1 THEN N'Adresse' WHEN 2 THEN N'Anlage' ELSE N'Fälligkeit' END AS Typ, a.Nummer AS KdNr, a.SuchName, a.Name1, a.Ort,
-            an.Bezeichnung AS Anlage, f.Bezeichnung AS Fälligkeit, f.[Fälligkeit] AS FälligAm, an.AnlageID, u.AnlageBaumID, u.BaumID AS TypBaumID,
+        SELECT CASE u.Typ WHEN 1 THEN N'Adresse' WHEN 2 THEN N'Anlage' WHEN 5 THEN N'Vertrag' WHEN 6 THEN N'Positionen' ELSE N'Fälligkeit' END AS [Gefunden in],
+            a.Nummer AS KdNr, a.SuchName, a.Name1, a.Ort, an.Bezeichnung AS Anlage, f.Bezeichnung AS Fälligkeit, f.[Fälligkeit] AS FälligAm,
+            v.Bezeichnung AS Vertrag, pk.Bezeichnung AS Positionen, an.AnlageID, u.AnlageBaumID, u.BaumID AS TypBaumID,
             CAST(a.Nummer AS nvarchar(20)) + N' ' + ISNULL(a.SuchName, N'') + N' ' + ISNULL(a.Name1, N'') + N' ' + ISNULL(an.Bezeichnung, N'')
-                + N' ' + ISNULL(f.Bezeichnung, N'') AS Text
+                + N' ' + ISNULL(f.Bezeichnung, N'') + N' ' + ISNULL(v.Bezeichnung, N'') + N' ' + ISNULL(pk.Bezeichnung, N'') AS Text
         FROM Unter u INNER JOIN Adressen a ON a.Gruppe = 1 AND a.Nummer = u.AdrNummer
             LEFT JOIN KD_Baum ab ON ab.BaumID = u.AnlageBaumID LEFT JOIN KD_Anlagen an ON an.AnlageID = ab.ObjektID
             LEFT JOIN KD_Fälligkeiten f ON u.Typ = 4 AND f.BaumID = u.BaumID
-        WHERE u.Typ IN (1, 2, 4) AND (@BaumTyp = -1 OR u.Typ = @BaumTyp) AND (@FilterMakroID = -1 OR an.MakroID = @FilterMakroID)) s
+            LEFT JOIN KD_Vertraege v ON u.Typ = 5 AND v.VertragsID = u.ObjektID
+            LEFT JOIN KD_Positionen_Kopf pk ON u.Typ = 6 AND pk.PositionsKopfID = u.ObjektID
+        WHERE u.Typ IN (1, 2, 4, 5, 6) AND (@BaumTyp = -1 OR u.Typ = @BaumTyp) AND (@FilterMakroID = -1 OR an.MakroID = @FilterMakroID)) s
     WHERE s.Text LIKE @SuchBegriff AND s.Text LIKE @SuchBegriff2 AND s.Text LIKE @SuchBegriff3
 END
 GO
@@ -6810,7 +6793,9 @@ CREATE TABLE [dbo].[KrediVerw_Temp_RechnungAuswahlErweitert] (
     [ZahlungBisher] DECIMAL(18, 2) NULL, [Skonto] DECIMAL(18, 2) NULL, [Minderung] DECIMAL(18, 2) NULL, [Gutschrift] DECIMAL(18, 2) NULL,
     [OPBetrag] DECIMAL(18, 2) NULL, [Konto] NVARCHAR(50) NULL, [GegenKonto] NVARCHAR(50) NULL, [Kostenstelle] NVARCHAR(50) NULL,
     [Kommission] NVARCHAR(255) NULL, [Sachbearbeiter] NVARCHAR(255) NULL, [KontoEvrovan] NVARCHAR(50) NULL, [Betrag] DECIMAL(18, 2) NULL,
-    [Bemerkung] NVARCHAR(MAX) NULL, [Gruppierung] NVARCHAR(255) NULL)
+    [Bemerkung] NVARCHAR(MAX) NULL, [Gruppierung] NVARCHAR(255) NULL, [OffeneGutschrift] DECIMAL(18, 2) NULL, [Zahlbetrag] DECIMAL(18, 2) NULL,
+    [SkontoVorschlag] DECIMAL(18, 2) NULL, [OPBetragOhneSkontoV] DECIMAL(18, 2) NULL, [DrkWährung] NVARCHAR(10) NULL, [Druckwährung] NVARCHAR(10) NULL,
+    [Bankeinzug] BIT NULL, [ZahlungGesperrt] BIT NULL)
 GO
 -- The invoices in the filter, one row each, or with @Detailbuchungen one row per booking (its
 -- kind, amount as booked, date and remark). RechnungsArt 1 open, 2 paid, 3 overpaid, else all;
@@ -6914,7 +6899,7 @@ BEGIN
     SET NOCOUNT ON
     DECLARE @OP float
     SET @OP = -(SELECT ISNULL(SUM(Betrag), 0) FROM KrediVerw_Buchungen WHERE RechNr = @RechNr AND LiefNr = @LiefNr AND OPBerechnung = 1 AND ISNULL(Tag, '') <> 'SkontoVorschlag')
-    UPDATE KrediVerw_TempAuswahl SET OPBetrag = @OP, Zahlbetrag = @OP - ISNULL(Skonto, 0)
+    UPDATE KrediVerw_Temp_RechnungAuswahlErweitert SET OPBetrag = @OP, Zahlbetrag = @OP - ISNULL(Skonto, 0)
     WHERE RechnerId = @RechnerId AND RechNr = @RechNr AND LiefNr = @LiefNr
 END
 GO
@@ -7254,4 +7239,108 @@ BEGIN
     ORDER BY d.KdNr, d.RechNr
     DROP TABLE #Debi
 END
+GO
+
+-- pm_TerminKommentar (101 tpTermin.TerminBearbeiten): the comments of an appointment, keyed by its
+-- type (ProjektID) and LfdNr; moved to the new type when an edit changes it.
+IF OBJECT_ID(N'dbo.pm_TerminKommentar') IS NULL CREATE TABLE [dbo].[pm_TerminKommentar] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ProjektID] INT NULL,
+    [LfdNr] INT NULL
+);
+GO
+
+-- Adressen.Zeitmarke (022 tblAdressen, 056 Adressen): the address row's version stamp.
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'Adressen' AND COLUMN_NAME = 'Zeitmarke')
+ALTER TABLE Adressen ADD [Zeitmarke] ROWVERSION NULL
+GO
+
+-- KD_Vertraege (014 KDVertrag, 006 KDDetailVertrag/KDDruckProvider): the service contracts that hang
+-- in the tree KD_Baum (Typ 5, ObjektID = VertragsID) below a plant.
+IF OBJECT_ID(N'dbo.KD_Vertraege') IS NULL CREATE TABLE [dbo].[KD_Vertraege] (
+    [VertragsID] INT NOT NULL PRIMARY KEY,
+    [Bezeichnung] NVARCHAR(50) NULL,
+    [Abschlußdatum] DATETIME NULL,
+    [Enddatum] DATETIME NULL,
+    [Vorher_anrufen] BIT NULL,
+    [Bemerkung] NVARCHAR(MAX) NULL,
+    [WordDokument] NVARCHAR(80) NULL
+);
+GO
+-- KD_Positionen_Kopf (014 KDPositionsKopf, 071 Adresse): the header of a plant's positions in the
+-- tree KD_Baum (Typ 6, ObjektID = PositionsKopfID), with its billing and postal address.
+IF OBJECT_ID(N'dbo.KD_Positionen_Kopf') IS NULL CREATE TABLE [dbo].[KD_Positionen_Kopf] (
+    [PositionsKopfID] INT NOT NULL PRIMARY KEY,
+    [Bezeichnung] NVARCHAR(50) NULL,
+    [Abschlußdatum] DATETIME NULL,
+    [Enddatum] DATETIME NULL,
+    [Vorher_anrufen] BIT NULL,
+    [Bemerkung] NVARCHAR(MAX) NULL,
+    [BemerkungEinmalig] NVARCHAR(MAX) NULL,
+    [VorNummer] NVARCHAR(5) NULL,
+    [SchlussNummer] NVARCHAR(5) NULL,
+    [ZahlNummer] NVARCHAR(5) NULL,
+    [Rech_AdrArt] TINYINT NULL,
+    [Rech_AdrGrp] TINYINT NULL,
+    [Rech_AdrNummer] INT NULL,
+    [Post_AdrArt] TINYINT NULL,
+    [Post_AdrGrp] TINYINT NULL,
+    [Post_AdrNummer] INT NULL,
+    [VertretenDurch] NVARCHAR(250) NULL,
+    [MonteurNummer] INT NULL
+);
+GO
+
+-- pm_GKalenderTermineGelöscht (101 GKalenderLöschTermin/-Provider, tpTermin.TerminBearbeiten): the online
+-- calendar events of deleted or rewritten bookings, queued until the calendar sync removes them.
+IF OBJECT_ID(N'dbo.pm_GKalenderTermineGelöscht') IS NULL CREATE TABLE [dbo].[pm_GKalenderTermineGelöscht] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [EventID] NVARCHAR(255) NULL,
+    [KalenderID] NVARCHAR(255) NULL,
+    [LfdNr] INT NULL,
+    [ProjektID] INT NULL,
+    [RessourceID] INT NULL,
+    [Personal_Arbeitsmittel] NVARCHAR(255) NULL,
+    [Beschreibung] NVARCHAR(MAX) NULL,
+    [Anfang] DATETIME NULL,
+    [Ende] DATETIME NULL,
+    [Geändert] DATETIME NULL,
+    [GeändertGoogle] DATETIME NULL,
+    [Gelöscht] DATETIME NULL DEFAULT GETDATE()
+);
+GO
+-- TpTerminView (101 scheduler: calendar sync, tooltip and SMS placeholders, tpTermin's billing address):
+-- one row per booked resource of an appointment; the billing address is the appointment's customer.
+CREATE VIEW TpTerminView AS
+    SELECT b.ProjektID AS Termin_ProjektId, b.TeilaufgabeNr AS Termin_LfdNr, b.RessourceID AS Termin_RessourceID,
+        o.Bezeichnung AS Termin_PersonalArbeitsmittel, t.Beschreibung AS Termin_Beschreibung, t.Anfang AS Termin_Anfang, t.Ende AS Termin_Ende,
+        a.Nummer AS Rech_KdNr, a.SuchName AS Rech_KdSuchname, a.Name1 AS Rech_KdName1, a.Name2 AS Rech_KdName2, a.Name3 AS Rech_KdName3,
+        a.Straße AS Rech_KdStrasse, a.PLZ AS Rech_KdPLZ, a.Ort AS Rech_KdOrt, a.Telefon AS Rech_KdTelefon, a.Handy AS Rech_KdMobil
+    FROM pm_RessourcenBelegung b INNER JOIN pm_ProjektTeilaufgaben t ON t.ProjektID = b.ProjektID AND t.LfdNr = b.TeilaufgabeNr
+        LEFT JOIN pm_Objekte o ON o.RessourceID = b.RessourceID
+        LEFT JOIN pm_TeilaufgabenKundenVerknüpfung k ON k.VorgangNr = b.ProjektID AND k.ProjektLfdNr = b.TeilaufgabeNr
+        LEFT JOIN Adressen a ON a.Nummer = k.KundenNr AND a.Gruppe = 1
+GO
+-- KD_Positionen (014 KDPosition/KDPositionProvider, 006 KDDetailPositionen and prints): the article
+-- lines below a positions header (KopfID = KD_Positionen_Kopf.PositionsKopfID).
+IF OBJECT_ID(N'dbo.KD_Positionen') IS NULL CREATE TABLE [dbo].[KD_Positionen] (
+    [KopfID] INT NOT NULL,
+    [ZeilenNr] INT NOT NULL,
+    [ArtikelIdent] INT NULL,
+    [HKZ] NVARCHAR(4) NULL,
+    [BestellNummer] NVARCHAR(15) NULL,
+    [VK] FLOAT NULL,
+    [Menge] FLOAT NULL,
+    [Kennziffer] NVARCHAR(2) NULL,
+    [Paket] NVARCHAR(1) NULL,
+    [Löschkennzeichen] BIT NULL,
+    [Gedruckt] BIT NULL,
+    [Verarbeitet] BIT NULL,
+    [MWST] FLOAT NULL,
+    [DBKalk] BIT NULL,
+    [Kurztext] NVARCHAR(40) NULL,
+    [Wartung] BIT NULL,
+    [Rechnung] BIT NULL,
+    PRIMARY KEY ([KopfID], [ZeilenNr])
+);
 GO

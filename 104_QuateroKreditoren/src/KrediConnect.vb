@@ -58,7 +58,7 @@ Public Class KrediConnect
             Cmd.Parameters.AddWithValue("@ZahlungGesperrt", Filter.ZahlungGesperrt)
             Cmd.ExecuteNonQuery()
         End If
-        Return Auswahl("KrediVerw_TempAuswahl")
+        Return Auswahl("KrediVerw_Temp_RechnungAuswahlErweitert")
     End Function
 
     ''' <summary>The invoices of the print lists, selected by the procedure for this computer.</summary>
@@ -100,7 +100,7 @@ Public Class KrediConnect
     ''' <summary>Sets or clears the payment block of the invoices selected in the payment list.</summary>
     Public Shared Function ZahlungsausgangAuswahl_ZahlungGesperrtSetzen(ByVal ZahlungGesperrt As Boolean) As Boolean
         Dim Cmd As SqlCommand = SqlConnector.CreateSqlCommand
-        Cmd.CommandText = "UPDATE KrediVerw_Rechnungen SET ZahlungGesperrt=@Gesperrt WHERE EXISTS (SELECT ID FROM KrediVerw_TempAuswahl t " &
+        Cmd.CommandText = "UPDATE KrediVerw_Rechnungen SET ZahlungGesperrt=@Gesperrt WHERE EXISTS (SELECT ID FROM KrediVerw_Temp_RechnungAuswahlErweitert t " &
             "WHERE t.RechnerId=@RechnerId AND t.Auswahl<>0 AND t.RechNr=KrediVerw_Rechnungen.RechNr AND t.LiefNr=KrediVerw_Rechnungen.LiefNr)"
         Cmd.Parameters.AddWithValue("@Gesperrt", ZahlungGesperrt)
         Cmd.Parameters.AddWithValue("@RechnerId", SqlConnector.GetSqlComputerId)

@@ -47,7 +47,7 @@ Public Class KrediDruckProvider
 
     Private Function Zahlungen() As DataTable
         Dim cmd As SqlClient.SqlCommand = KrediConnect.SqlConnector.CreateSqlCommand()
-        cmd.CommandText = "SELECT * FROM KrediVerw_TempAuswahl WHERE RechnerId=@RechnerID AND Auswahl<>0 ORDER BY LiefNr, RechNr"
+        cmd.CommandText = "SELECT * FROM KrediVerw_Temp_RechnungAuswahlErweitert WHERE RechnerId=@RechnerID AND Auswahl<>0 ORDER BY LiefNr, RechNr"
         cmd.Parameters.AddWithValue("@RechnerID", KrediConnect.SqlConnector.GetSqlComputerId())
         Return KrediConnect.SqlConnector.GetData(cmd)
     End Function

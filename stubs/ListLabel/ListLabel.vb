@@ -347,7 +347,7 @@ Namespace Global.combit.ListLabel25
         End Property
 
         ''' <summary>A path as the program writes it (Windows separators) in this system's form.</summary>
-        Private Shared Function LocalPath(ByVal p As String) As String
+        Friend Shared Function LocalPath(ByVal p As String) As String
             Return If(p, "").Replace("\"c, Path.DirectorySeparatorChar)
         End Function
 

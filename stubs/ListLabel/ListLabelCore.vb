@@ -1,8 +1,9 @@
 ' STAND-IN: the core job calls and the preview control of combit List & Label 25 (a report
 ' renderer that can't be had here), with only the members the code calls; see ListLabel.vb. A job
 ' (LlPrintStart ... LlPrintEnd) writes the variables at each LlPrint and the fields at each
-' LlPrintFields to the same plain text file as ListLabel.Print. Nothing overflows a page, no
-' layout is read (every identifier counts as used), dialogs show nothing and return as if OK was
+' LlPrintFields to the same plain text file as ListLabel.Print. Nothing overflows a page. The
+' project file is read as plain text at LlPrintStart: a variable or field is used when the text
+' names it (LlGetUsedIdentifiers gives no list). Dialogs show nothing and return as if OK was
 ' pressed. The preview control is an empty control that keeps the file name and page it is given.
 ' A preview file (PreviewFile, LlStgsys*) is the plain text file a job wrote: one page, and
 ' ConvertTo copies it to the target file whatever the format asked for.
@@ -75,6 +76,7 @@ Namespace Global.combit.ListLabel25
         Private m_Job As StringBuilder
         Private m_Page As Integer
         Private m_Row As Integer
+        Private m_Project As String = ""
 
         Public Sub LlPreviewSetTempPath(ByVal TempPath As String)
             If TempPath <> "" Then Me.TempPath = TempPath
@@ -90,12 +92,19 @@ Namespace Global.combit.ListLabel25
             Return New List(Of String)
         End Function
 
+        ''' <summary>Whether the project of the running job names the variable.</summary>
         Public Function LlPrintIsVariableUsed(ByVal Name As String) As Boolean
-            Return True
+            Return ProjectNames(Name)
         End Function
 
+        ''' <summary>Whether the project of the running job names the field; a trailing * stands for any rest.</summary>
         Public Function LlPrintIsFieldUsed(ByVal Name As String) As Boolean
-            Return True
+            Return ProjectNames(Name)
+        End Function
+
+        Private Function ProjectNames(ByVal Name As String) As Boolean
+            Dim muster As String = "(?<![\w.])" & RegularExpressions.Regex.Escape(Name).Replace("\*", "[\w.]*") & "(?![\w.])"
+            Return RegularExpressions.Regex.IsMatch(m_Project, muster, If(Owner.VarsCaseSensitive, RegularExpressions.RegexOptions.None, RegularExpressions.RegexOptions.IgnoreCase))
         End Function
 
         Public Sub LlSetOption(ByVal [Option] As LlOption, ByVal Value As Integer)
@@ -155,6 +164,8 @@ Namespace Global.combit.ListLabel25
             Owner.AutoProjectFile = ProjectFile
             Owner.AutoDestination = If(Mode = LlPrintMode.Export, LlPrintMode.Export, LlPrintMode.Preview)
             m_Job = Owner.StartOutput()
+            Dim f As String = ListLabel.LocalPath(ProjectFile)
+            m_Project = If(IO.File.Exists(f), IO.File.ReadAllText(f), "")
             m_Page = 0
             m_Row = 0
         End Sub

@@ -110,6 +110,8 @@ Public Class KreditorenTests
         Assert.Equal({500D, 490D, 10D}, {CDec(zeile("OPBetrag")), CDec(zeile("Zahlbetrag")), CDec(zeile("Skonto"))})
         zeile("Auswahl") = True
         liste.SaveChanges()
+        ' The transfer file and print (DatenAufbereiten) read the ticked row with its discount from here.
+        Assert.Equal(10D, CDec(SqlConnect.GetOneValue("SELECT SkontoVorschlag FROM KrediVerw_Temp_RechnungAuswahlErweitert WHERE Auswahl=1 AND RechnerId='" & SqlConnect.GetSqlComputerId() & "'")))
         Assert.True(KrediConnect.Kreditoren_ZahlungsausgangBuchen(Date.Today, "1200", "3736", "3700", KrediConnect.KrediZahlTyp.DirektGebucht, "Bank"))
 
         Assert.Equal(0, k.GetOPBetrag())

@@ -118,4 +118,19 @@ Public Class KDStapelTests
         Assert.Equal({CStr(adr.Nummer), "Regie Anlage Therme"}, {CStr(zeile("KdNr")), CStr(zeile("Ausstattung"))})
     End Sub
 
+    <Fact>
+    Public Sub DerVertragEinerAnlageWirdGespeichertUndGefunden()
+        Dim adr = AnlageMitFälligkeit("Eichenhof", New KDFälligkeit With {.Bezeichnung = "Wartung", .Fälligkeit = #8/1/2026#, .Intervall = 5, .Wartung = True})
+        Dim anlBaum = CInt(Quatero.Kundendienst.KDConnect.KD_SucheDetail("Eichenhof", Quatero.Kundendienst.KDConnect.KDSucheDetailBaumTyp.Anlage, -1).Rows(0)("TypBaumID"))
+        ' As the tree's menu adds a contract below the plant; its window fills in the name.
+        Dim vertrag As New KDVertrag With {.Bezeichnung = "Vollwartung", .Enddatum = #12/31/2027#}
+        KDBaumProviderBasis.AddChild(anlBaum, KDObjectTyp.Vertrag, vertrag.Anlegen())
+
+        Dim zeile = Quatero.Kundendienst.KDConnect.KD_SucheDetail("Eichenhof Vollwartung", Quatero.Kundendienst.KDConnect.KDSucheDetailBaumTyp.Vertrag, -1).Rows.Cast(Of DataRow).Single()
+        Assert.Equal({CStr(adr.Nummer), "Vertrag", "Vollwartung", CStr(anlBaum)}, {CStr(zeile("KdNr")), CStr(zeile("Gefunden in")), CStr(zeile("Vertrag")), CStr(zeile("AnlageBaumID"))})
+        Dim gelesen As New KDVertrag(vertrag.VertragsID)
+        gelesen.Nachlesen()
+        Assert.Equal({"Vollwartung", "31.12.2027", "02.01.1900"}, {gelesen.Bezeichnung, gelesen.Enddatum.ToString("dd.MM.yyyy"), gelesen.Abschlußdatum.ToString("dd.MM.yyyy")})
+    End Sub
+
 End Class

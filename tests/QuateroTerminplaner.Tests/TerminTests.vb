@@ -229,4 +229,32 @@ Public Class TerminTests
         Assert.Empty(ParkplatzProvider.GetParkplatzView("Rohrbruch", False).Rows)
     End Sub
 
+    <Fact>
+    Public Sub AnEditedAppointmentTakesItsNewTypeAndTextWithItsComments()
+        Dim Arten = {"Wartung", "Montage"}.Select(Function(a)
+                                                      SqlConnect.RunSql("INSERT INTO pm_Projekte (Bezeichnung) VALUES ('" & a & "')")
+                                                      Return CInt(SqlConnect.GetOneValue("SELECT MAX(ProjektID) FROM pm_Projekte"))
+                                                  End Function).ToArray()
+        Dim RessId = Monteur(46, "Sommer")
+        Dim Tm As New tpTermin With {.Anfang = #4/1/2026 8:00:00 AM#, .Ende = #4/1/2026 10:00:00 AM#, .Dauer = 2, .RessourceId = RessId,
+                                     .ProjektId = Arten(0), .Beschreibung = "Brenner warten", .KdNr = 0}
+        Tm.LfdNr = Tm.NeueLfdNr
+        Assert.True(Tm.TerminAnlegen(Nothing, {tpObjekt.GetObjekt(RessId)}, Nothing))
+        SqlConnect.RunSql("INSERT INTO pm_TerminKommentar (ProjektID, LfdNr) VALUES (" & Arten(0) & ", " & Tm.LfdNr & ")")
+
+        ' As the appointment window saves it: the stored appointment read twice, the new type and text set on one.
+        Dim Neu = tpConnect.GetTermin(Arten(0), Tm.LfdNr)
+        Neu.ProjektId = Arten(1)
+        Neu.Beschreibung = "Brenner tauschen"
+        Dim Zu As New System.Windows.Forms.Timer With {.Interval = 50}   ' an error box would fail the edit, not block it
+        AddHandler Zu.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso f.Modal).ToList().ForEach(Sub(f) f.Close())
+        Zu.Start()
+        Assert.True(Neu.TerminBearbeiten(tpConnect.GetTermin(Arten(0), Tm.LfdNr), Nothing, {tpObjekt.GetObjekt(RessId)}, Nothing))
+        Zu.Dispose()
+
+        Assert.Null(tpConnect.GetTermin(Arten(0), Tm.LfdNr))
+        Assert.Equal("Brenner tauschen", tpConnect.GetTermin(Arten(1), Tm.LfdNr).Beschreibung)
+        Assert.Equal(Arten(1), CInt(SqlConnect.GetOneValue("SELECT ProjektID FROM pm_TerminKommentar WHERE LfdNr=" & Tm.LfdNr)))
+    End Sub
+
 End Class

@@ -42,7 +42,7 @@ Public Class DruckengineTests
         Sql("UPDATE Auftrag_Formular_Neu SET PDFDateinameMailVersand = '" & ziel.Replace("/", "\") & "' WHERE FormStatus = 100 AND FormNummer = 1")
         Sql("INSERT INTO KleinteilKopf (Nummer, KundenNummer, Art, ErfassungsDatum, Vortext, SchlussText, Beschreibung, Vor_ExterneBemerkungDrucken, Leerzeilen, MwstDruck, MWST, VorherAnrufen, ZuHändenDrucken, Name1, Ort, Gruppe, Mareon_Mieterschaden, Mareon_Versicherungsfall) VALUES ('R-10', 7, 1, '2026-03-02', 'Wir berechnen', 'Danke', 'Heizung Keller', 0, 0, 0, 0.19, 0, 0, 'Firma Muster', 'Köln', 1, 0, 0)")
         ' The print table as the front end fills it for its program instance before it calls the engine.
-        Sql("INSERT INTO tmpRegieDrucktabelle (ProgID, VorgangNr, LfdNr, SortID, Zeilentyp, ControlString, Position, Bezeichnung, Menge, Einheit, EP, GP, IsPaketPos, IsUnterPos) VALUES ('TEST', 'R-10', 1, 1, 0, '{}', '1', 'Thermostat', 3, 'Stk', 12.5, 37.5, 0, 0)")
+        Sql("INSERT INTO tmpRegieDrucktabelle (ProgID, VorgangNr, LfdNr, SortID, Zeilentyp, ControlString, Position, Bezeichnung, Bez2, Menge, Einheit, EP, GP, IsPaketPos, IsUnterPos) VALUES ('TEST', 'R-10', 1, 1, 0, '{}', '1', 'Thermostat', '', 3, 'Stk', 12.5, 37.5, 0, 0)")
 
         Dim engine As New evrovanDruckengine With {.Datenpfad = Ordner, .LokalerPfad = Ordner}
         engine.AusgabeRegievorgang("TEST", "R-10", 1, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.PDFExport, 100, 1, Nothing)
@@ -57,6 +57,8 @@ Public Class DruckengineTests
         Assert.Contains("Vortext=Wir berechnen", text)
         Assert.Contains("Adresse1.Name1=Firma Muster", text)
         Assert.Contains("AnzahlDatensätze=1", text)
+        ' The position goes out as a table row: the empty template names no KeineDetailsAusgeben.
+        Assert.Matches("\[Row \d+\][^\[]*Bezeichnung=Thermostat", text)
     End Sub
 
     <Fact>
