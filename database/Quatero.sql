@@ -7344,3 +7344,14 @@ IF OBJECT_ID(N'dbo.KD_Positionen') IS NULL CREATE TABLE [dbo].[KD_Positionen] (
     PRIMARY KEY ([KopfID], [ZeilenNr])
 );
 GO
+-- AB_GetStringFromStatus (014, 054, 071, 101): the name of an order status, as evrovanProjektauftrag.AB_GetStringFromStatus (049) gives it.
+CREATE FUNCTION dbo.AB_GetStringFromStatus (@Konst int) RETURNS nvarchar(50) AS
+BEGIN
+    RETURN CASE @Konst WHEN 10 THEN N'Blankett' WHEN 20 THEN N'Angebot' WHEN 30 THEN N'Materialbedarf' WHEN 40 THEN N'Auftrag'
+        WHEN 50 THEN N'Lieferschein' WHEN 60 THEN N'Abschlagrechnung' WHEN 70 THEN N'Schlussrechnung' WHEN 80 THEN N'Gutschrift'
+        WHEN 90 THEN N'Bestellung' WHEN 100 THEN N'Regierechnung' WHEN 110 THEN N'Sammelrechnung' WHEN 120 THEN N'Wartungsrechnung'
+        WHEN 0 THEN N'Angebot' WHEN 1 THEN N'Regierechnung' WHEN 2 THEN N'Lieferschein' WHEN 3 THEN N'Sammelrechnung'
+        WHEN 4 THEN N'Gutschrift' WHEN 5 THEN N'Arbeitsauftrag' WHEN 6 THEN N'Wartungsauftrag' WHEN 7 THEN N'Wartungsrechnung'
+        WHEN 8 THEN N'Auftrag' WHEN 9 THEN N'Kulanz' WHEN 11 THEN N'Storno' ELSE N'Ausserhalb des Bereichs' END
+END
+GO

@@ -45,7 +45,13 @@ Public Class Engine
         Con = New SqliteConnection("Data Source=" & path & ";Pooling=False")
         Con.Open()
         Functions.Register(Me, Con)
-        Sqlite("PRAGMA journal_mode=WAL; CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, body TEXT)")
+        Sqlite("PRAGMA journal_mode=WAL; CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, body TEXT); CREATE TABLE IF NOT EXISTS __funcs (name TEXT PRIMARY KEY COLLATE NOCASE, params TEXT, body TEXT)")
+        Using cmd = Con.CreateCommand()
+            cmd.CommandText = "SELECT name, params, body FROM __funcs"
+            Using rd = cmd.ExecuteReader()
+                While rd.Read() : AddFunction(rd.GetString(0), rd.GetString(1), rd.GetString(2)) : End While
+            End Using
+        End Using
         Sqlite(SystemViews.Replace("@db", "'" & DbName.Replace("'", "''") & "'"))
     End Sub
 
@@ -213,6 +219,12 @@ Public Class Engine
                     Throw New TSqlError(2714, "There is already an object named '" & name & "' in the database.")
                 End If
                 Sqlite("INSERT OR REPLACE INTO __procs (name, body) VALUES (@n, @b)", "@n", name, "@b", text)
+            Case TypeOf s Is CreateFunctionStatement ' a scalar function BEGIN RETURN <expression> END, kept as its SQLite expression
+                Dim f = DirectCast(s, CreateFunctionStatement), ps = String.Join(",", f.Parameters.Select(Function(p) p.VariableName.Value.ToLowerInvariant()))
+                Dim body = R(DirectCast(DirectCast(f.StatementList.Statements(0), BeginEndBlockStatement).StatementList.Statements(0), ReturnStatement).Expression)
+                Used.Clear()
+                Sqlite("INSERT OR REPLACE INTO __funcs (name, params, body) VALUES (@n, @p, @b)", "@n", f.Name.BaseIdentifier.Value, "@p", ps, "@b", body)
+                AddFunction(f.Name.BaseIdentifier.Value, ps, body)
             Case TypeOf s Is DropProcedureStatement
                 For Each o In DirectCast(s, DropProcedureStatement).Objects
                     Sqlite("DELETE FROM __procs WHERE name = @n", "@n", o.BaseIdentifier.Value)
@@ -439,6 +451,18 @@ Public Class Engine
             Return Run(Function() cmd.ExecuteNonQuery())
         End Using
     End Function
+
+    ''' <summary>Registers a user function: a call evaluates its expression with the arguments as its parameters.</summary>
+    Private Sub AddFunction(name As String, params As String, body As String)
+        Dim ps = params.Split({","c}, StringSplitOptions.RemoveEmptyEntries)
+        Con.CreateFunction(Of Object)(name, Function(args As Object()) As Object
+                                                Using cmd = Con.CreateCommand()
+                                                    cmd.CommandText = "SELECT " & body
+                                                    For i = 0 To ps.Length - 1 : cmd.Parameters.AddWithValue(ps(i), If(i < args.Length AndAlso args(i) IsNot Nothing, args(i), DBNull.Value)) : Next
+                                                    Return cmd.ExecuteScalar()
+                                                End Using
+                                            End Function, True)
+    End Sub
 
     ''' <summary>Runs SQL of the stand-in itself with name/value pairs; gives the first value.</summary>
     Private Function Sqlite(sql As String, ParamArray pairs As Object()) As Object

@@ -257,4 +257,39 @@ Public Class TerminTests
         Assert.Equal(Arten(1), CInt(SqlConnect.GetOneValue("SELECT ProjektID FROM pm_TerminKommentar WHERE LfdNr=" & Tm.LfdNr)))
     End Sub
 
+    <Fact>
+    Public Sub TheAppointmentWindowShowsAStoredAppointmentWithItsCustomersOrders()
+        SqlConnect.RunSql("INSERT INTO Adressen (Nummer, Gruppe, SuchName, Name1) VALUES (4716, 1, 'KOCH', 'Udo Koch')")
+        SqlConnect.RunSql("INSERT INTO Projekte (ProjektNr, Bezeichnung, AdrKunde) VALUES ('A-4716', 'Bad Koch', 4716)")
+        SqlConnect.RunSql("INSERT INTO Auftrag (AuftragNr, Status) VALUES ('A-4716', 40)")
+        Dim RessId = Monteur(47, "Graf")
+        Dim Tm As New tpTermin With {.Anfang = #4/2/2026 9:00:00 AM#, .Ende = #4/2/2026 10:00:00 AM#, .Dauer = 1, .RessourceId = RessId,
+                                     .ProjektId = 1, .Beschreibung = "Armatur montieren", .KdNr = 4716}
+        Tm.LfdNr = Tm.NeueLfdNr
+        Assert.True(Tm.TerminAnlegen(Nothing, {tpObjekt.GetObjekt(RessId)}, Nothing))
+
+        Dim Boxen As New List(Of String)   ' an error box is recorded and closed
+        Dim Zu As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler Zu.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso f.Modal).ToList().ForEach(Sub(f)
+                                                                                                                                   Boxen.Add(f.Text)
+                                                                                                                                   f.Close()
+                                                                                                                               End Sub)
+        Zu.Start()
+        Dim Planer = tpMain.Create()
+        Planer.Show()
+        Planer.TerminBearbeiten(Tm.ProjektId, Tm.LfdNr)   ' as a reminder or the search opens it
+        Zu.Dispose()
+        Dim Fenster = Application.OpenForms.OfType(Of tpTerminDetails).Single()
+        Dim Alle As Func(Of Control, IEnumerable(Of Control)) = Nothing
+        Alle = Function(c) c.Controls.Cast(Of Control).SelectMany(Function(k) {k}.Concat(Alle(k)))
+        Dim Texte = Alle(Fenster).Select(Function(c) c.Text).ToList()
+        Dim Aufträge = Alle(Fenster).OfType(Of Quatero.Controls.EvrovanMCComboBox).Single().SourceDataTable
+        Fenster.Close()
+        Planer.Close()
+        Assert.Empty(Boxen)
+        Assert.Contains("Armatur montieren", Texte)
+        Assert.Contains("Udo Koch", Texte)
+        Assert.Equal({"A-4716", "Auftrag"}, {CStr(Aufträge.Rows(0)("Projekt")), CStr(Aufträge.Rows(0)("Aktueller Status"))})
+    End Sub
+
 End Class

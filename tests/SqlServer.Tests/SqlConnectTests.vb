@@ -87,6 +87,15 @@ Public Class SqlConnectTests
     End Sub
 
     <Fact>
+    Public Sub UserFunctionGivesTheStatusName()
+        Dim cmd = SqlConnect.CreateSqlCommand()
+        cmd.CommandText = "SELECT dbo.AB_GetStringFromStatus(@Art)"
+        cmd.Parameters.AddWithValue("@Art", 40)
+        Assert.Equal("Auftrag", SqlConnect.GetOneValue(cmd))
+        Assert.Equal("Ausserhalb des Bereichs", SqlConnect.GetOneValue("SELECT dbo.AB_GetStringFromStatus(NULL)"))
+    End Sub
+
+    <Fact>
     Public Sub WrongStatementGivesTheServersMessage()
         Dim ex = Assert.Throws(Of SqlException)(Sub() SqlConnect.GetData(New SqlCommand("SELECT Nummer FROM Adresen", SqlConnect.GetSqlCon()), False))
         Assert.Equal("Invalid object name 'Adresen'.", ex.Errors(0).Message)
