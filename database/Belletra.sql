@@ -2314,3 +2314,101 @@ BEGIN
     ORDER BY x.Matchcode
 END
 GO
+-- 020_BelleTraAdressen: the address batch (AdrStapel) of each computer (RechnerId): the addresses
+-- AdrGetStapel picked by the range filter, with their Auswahl ticks, read by the batch functions,
+-- prints, exports and form letters (columns as 020 reads them).
+IF OBJECT_ID(N'dbo.AdrAuswahlStapel') IS NULL
+CREATE TABLE AdrAuswahlStapel (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] nvarchar(128) NOT NULL, [Auswahl] bit NULL, [Markiert] bit NULL,
+    [Gruppe] tinyint NOT NULL, [UnterGruppe] smallint NULL, [Nummer] int NOT NULL, [SuchName] nvarchar(255) NULL, [Anrede] nvarchar(255) NULL,
+    [Name1] nvarchar(255) NULL, [Name2] nvarchar(255) NULL, [Straße] nvarchar(255) NULL, [Land] nvarchar(255) NULL,
+    [PLZ] nvarchar(255) NULL, [Ort] nvarchar(255) NULL, [Telefon] nvarchar(255) NULL, [Fax] nvarchar(255) NULL, [eMail] nvarchar(255) NULL,
+    [mobil] nvarchar(255) NULL, [Anlagedatum] datetime NULL, [BankName] nvarchar(255) NULL, [BLZ] nvarchar(255) NULL, [BankKontoNummer] nvarchar(255) NULL,
+    [IBAN] nvarchar(255) NULL, [BIC] nvarchar(255) NULL, [SEPAMandatsreferenz] nvarchar(255) NULL, [KontoInhaber] nvarchar(255) NULL, [Bankeinzug] bit NULL,
+    [Zahlungsfrist] smallint NULL, [Skontofrist] smallint NULL, [Skonto] float NULL, [Rabatt] float NULL, [Briefanrede] nvarchar(255) NULL,
+    [zuHänden] nvarchar(255) NULL, [Bonität] smallint NULL, [FibuKontonummer] nvarchar(255) NULL, [Bemerkung] nvarchar(max) NULL,
+    [UserDef1] nvarchar(max) NULL, [UserDef2] nvarchar(max) NULL, [UserDef3] nvarchar(max) NULL, [UserDef4] nvarchar(max) NULL,
+    [UserDef5] nvarchar(max) NULL, [UserDef6] nvarchar(max) NULL, [UserDef7] nvarchar(max) NULL, [UserDef8] nvarchar(max) NULL,
+    [UserDef9] nvarchar(max) NULL, [UserDef10] nvarchar(max) NULL, [UserDef11] nvarchar(max) NULL, [UserDef12] nvarchar(max) NULL,
+    [SumUmsatzNetto] float NULL, [SumUmsatzBrutto] float NULL, [AnzahlDebitoren] int NULL)
+GO
+-- AdrGetStapel (AdrConnect.DatenSucheStapel): fills the batch of @RechnerId anew with the addresses
+-- of @Gruppe inside the ranges ("%" leaves a bound open; a "to" value compares the start of the
+-- field, so "M" to "M" takes every M), the place and remark like @Ort and @Bemerkung, with
+-- @Markiert only the marked ones and with @SelektionAktiv the field criterion (on MasterTable: the
+-- address with its user fields); all start ticked. LiBraS addresses have no sub-group and no
+-- turnover view here, so @UnterGruppe and the extended filter's values are taken but not applied.
+CREATE PROCEDURE [dbo].[AdrGetStapel] @RechnerId nvarchar(128), @Gruppe int, @UnterGruppe int,
+    @SuchnameVon nvarchar(255), @SuchnameBis nvarchar(255), @Name1Von nvarchar(255), @Name1Bis nvarchar(255),
+    @NummerVon int, @NummerBis int, @StraßeVon nvarchar(255), @StraßeBis nvarchar(255), @PLZVon nvarchar(255), @PLZBis nvarchar(255),
+    @Ort nvarchar(255), @SelektionAktiv bit = 0, @SQLSelektionKrit nvarchar(max) = N'', @Bemerkung nvarchar(255) = N'%',
+    @Markiert bit = 0, @ErweitertFilterAktiv bit = 0, @UmsatzNettoVon float = 0, @UmsatzNettoBis float = 0,
+    @UmsatzDatumVon datetime = NULL, @UmsatzDatumBis datetime = NULL, @Umsatz_MitKassenUmsatz bit = 0, @Umsatz_MitRechnungsumsatz bit = 0,
+    @Umsatz_MitLieferscheinUmsatz bit = 0, @SQLFelder nvarchar(max) = N'', @SQLFelderSelect nvarchar(max) = N'',
+    @SQLInteressen nvarchar(max) = N'', @SQLSortierung nvarchar(max) = N''
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM AdrAuswahlStapel WHERE RechnerId = @RechnerId
+    DECLARE @sql nvarchar(max) = N'INSERT INTO AdrAuswahlStapel (RechnerId, Auswahl, Markiert, Gruppe, Nummer, SuchName, Anrede, Name1, Name2, [Straße], Land, PLZ, Ort,'
+        + N' Telefon, Fax, eMail, mobil, Anlagedatum, BankName, BLZ, BankKontoNummer, IBAN, BIC, SEPAMandatsreferenz, KontoInhaber, Bankeinzug, Zahlungsfrist, Skontofrist, Skonto, Rabatt,'
+        + N' Briefanrede, [zuHänden], [Bonität], FibuKontonummer, Bemerkung, UserDef1, UserDef2, UserDef3, UserDef4, UserDef5, UserDef6, UserDef7, UserDef8,'
+        + N' UserDef9, UserDef10, UserDef11, UserDef12)'
+        + N' SELECT @RechnerId, 1, ISNULL(a.Markiert, 0), a.Gruppe, a.Nummer, a.SuchName, a.Anrede, a.Name1, a.Name2, a.Strasse, a.Land, a.PLZ, a.Ort,'
+        + N' a.Telefon, a.Fax, a.eMail, a.Handy, a.Anlagedatum, a.BankName, a.BLZ, a.BankKontoNummer, a.IBAN, a.BIC, a.SEPAMandatsreferenz, a.KontoInhaber, a.Bankeinzung, a.Zahlungsfrist, a.Skontofrist, a.Skonto, a.Rabatt,'
+        + N' a.Briefanrede, a.[zuHänden], a.[Bonität], a.FibuKontonummer, a.Bemerkung, a.UserDef1, a.UserDef2, a.UserDef3, a.UserDef4,'
+        + N' a.UserDef5, a.UserDef6, a.UserDef7, a.UserDef8, a.UserDef9, a.UserDef10, a.UserDef11, a.UserDef12'
+        + N' FROM (SELECT ad.*, u.Userdef1 AS UserDef1, u.Userdef2 AS UserDef2, u.Userdef3 AS UserDef3, u.Userdef4 AS UserDef4, u.Userdef5 AS UserDef5, u.Userdef6 AS UserDef6,'
+        + N' u.Userdef7 AS UserDef7, u.Userdef8 AS UserDef8, u.Userdef9 AS UserDef9, u.Userdef10 AS UserDef10, u.Userdef11 AS UserDef11, u.Userdef12 AS UserDef12'
+        + N' FROM Adressen ad LEFT JOIN AdressenUserdef u ON u.AdrGruppe = ad.Gruppe AND u.AdrNummer = ad.Nummer) a'
+        + N' WHERE a.Gruppe = @Gruppe AND a.Nummer >= @NummerVon AND a.Nummer <= @NummerBis'
+        + N' AND (@SuchnameVon = N''%'' OR ISNULL(a.SuchName, N'''') >= @SuchnameVon) AND (@SuchnameBis = N''%'' OR LEFT(ISNULL(a.SuchName, N''''), LEN(@SuchnameBis)) <= @SuchnameBis)'
+        + N' AND (@Name1Von = N''%'' OR ISNULL(a.Name1, N'''') >= @Name1Von) AND (@Name1Bis = N''%'' OR LEFT(ISNULL(a.Name1, N''''), LEN(@Name1Bis)) <= @Name1Bis)'
+        + N' AND (@StrVon = N''%'' OR ISNULL(a.Strasse, N'''') >= @StrVon) AND (@StrBis = N''%'' OR LEFT(ISNULL(a.Strasse, N''''), LEN(@StrBis)) <= @StrBis)'
+        + N' AND (@PLZVon = N''%'' OR ISNULL(a.PLZ, N'''') >= @PLZVon) AND (@PLZBis = N''%'' OR LEFT(ISNULL(a.PLZ, N''''), LEN(@PLZBis)) <= @PLZBis)'
+        + N' AND ISNULL(a.Ort, N'''') LIKE @Ort AND ISNULL(CAST(a.Bemerkung AS nvarchar(max)), N'''') LIKE @Bemerkung AND (@Markiert = 0 OR a.Markiert = 1)'
+    IF @SelektionAktiv = 1 SET @sql = @sql + REPLACE(ISNULL(@SQLSelektionKrit, N''), N'MasterTable.', N'a.')
+    EXEC sp_executesql @sql, N'@RechnerId nvarchar(128), @Gruppe int, @SuchnameVon nvarchar(255), @SuchnameBis nvarchar(255), @Name1Von nvarchar(255), @Name1Bis nvarchar(255), @NummerVon int, @NummerBis int, @StrVon nvarchar(255), @StrBis nvarchar(255), @PLZVon nvarchar(255), @PLZBis nvarchar(255), @Ort nvarchar(255), @Bemerkung nvarchar(255), @Markiert bit',
+        @RechnerId = @RechnerId, @Gruppe = @Gruppe, @SuchnameVon = @SuchnameVon, @SuchnameBis = @SuchnameBis,
+        @Name1Von = @Name1Von, @Name1Bis = @Name1Bis, @NummerVon = @NummerVon, @NummerBis = @NummerBis, @StrVon = @StraßeVon, @StrBis = @StraßeBis,
+        @PLZVon = @PLZVon, @PLZBis = @PLZBis, @Ort = @Ort, @Bemerkung = @Bemerkung, @Markiert = @Markiert
+END
+GO
+-- AdrKopieren (AdrConnect.AdresseKopieren, called by Adresse.Kopieren after SetNeueNummer): the
+-- address row under the new number of its group, created today; with the options its phone
+-- numbers (Telefon), notes (AdressenLogbuch), user fields (AdressenUserdef), interests
+-- ([AdressenInteressen Neu]) and hyperlinks.
+CREATE PROCEDURE [dbo].[AdrKopieren] @AdrToCopy_Nummer int, @AdrToCopy_Gruppe int, @AdrNummerNeu int,
+    @CopyKontakte bit, @CopyNotizen bit, @CopySelektion bit, @CopyInteressen bit, @CopyHyperlinks bit
+AS
+BEGIN
+    SET NOCOUNT ON
+    INSERT INTO Adressen ([Nummer], [Anlagedatum], [Gruppe], [SuchName], [Anrede], [Anrede_Titel], [Name1], [Name2], [Strasse], [Land], [PLZ], [Ort], [Telefon], [Fax], [eMail], [Handy], [UserDefTelefonBezeichnung], [UserDefTelefon], [Briefanrede], [zuHänden], [Bemerkung], [Markiert], [BankName], [BLZ], [BankKontoNummer], [KontoInhaber], [Bankeinzung], [Bearbeiter], [Rabatt], [Zahlungsfrist], [Skontofrist], [Skonto], [PreisGruppe], [FibuKontonummer], [VersandBedingung], [Rabatt_Limit], [Kreditlimit], [UmsatzSteuerID], [SozialversicherungsNr], [Geburtstag], [Nachricht_Bestelleingang_eMail], [Nachricht_Bestelleingang_SMS], [Nachricht_Fehlermeldung_eMail], [Nachricht_Fehlermeldung_SMS], [Nachricht_Wareneingang_eMail], [Nachricht_Wareneingang_SMS], [VorTextNr], [SchlussTextNr], [ZahlBedingNr], [FirmenKunde], [Rechnungskopien], [AbobenachrichtigungspreisKz], [Auto_RechnungsErstellung], [VerkehrsNr], [VerlagsStammNr], [Verlagsauslieferung], [Unsere Kundennummer], [Kontaktperson], [BAG], [VersandArt], [Bestell_Verlagsauslieferung], [Franko ab], [Könemann], [Remissionstage], [Kundendatenblatt_Gedruckt], [Homepage], [Vormerken], [VNAusAdresse], [Bonität], [Jahresguthaben], [AktuellesGuthaben], [Organschaft], [Letzte_Änderung], [VVAAuslieferung], [BestGruppieren], [MitgliedIn], [Mitgliedsnummer], [Anrufen], [AutoBestellung], [AutoBestellung_Zeit], [FormVorlage01], [FormVorlage02], [KundenKartenNr], [ProPositionNeueRg], [LS_OhneBeschreibung], [KeinAbholschein], [IBAN], [BIC], [BücherGilde], [MinBestellwert], [MinBestellAnzahl], [MinBestellwertAktion], [MinBestellAnzahlAktion], [Kunde_deaktiv], [LS_MWSTSatz_Voll], [LS_MWSTSatz_halb], [MaxPosBestellMenge], [MaxPosBestellMengeAktion], [AutoBestellung_ZeitSA], [AuslieferungID], [ModusMinBestWert], [Name3], [Mahnen], [Gegenkonto], [Website], [VerkehrsNrLieferant], [SEPAMandatsreferenz], [AT_SteuerregistrierNr], [AboOhneRabatt], [MinBestellgewicht], [MinBestellgewichtAktion], [RgVierNachkommaStellen], [StaffelRabatt_Aktiv], [Lief_Kalkulationsfaktor], [AnzahlRückgaben], [SummeRückgaben], [Bestellung_AN], [Remission_AN], [Reklamation_AN], [ZusammenSchlussID], [TypID], [BelegArt], [Abbestellung_AN], [DSGVO_Vom], [LieferscheinKopien], [FakturaTyp], [BeiRechnungImmerPdfErstellen], [VKPreisgruppe], [VKPreisgruppenTyp], [GLN], [Meldung], [ExterneBemerkung], [BonAusgabe])
+    SELECT @AdrNummerNeu, GETDATE(), [Gruppe], [SuchName], [Anrede], [Anrede_Titel], [Name1], [Name2], [Strasse], [Land], [PLZ], [Ort], [Telefon], [Fax], [eMail], [Handy], [UserDefTelefonBezeichnung], [UserDefTelefon], [Briefanrede], [zuHänden], [Bemerkung], [Markiert], [BankName], [BLZ], [BankKontoNummer], [KontoInhaber], [Bankeinzung], [Bearbeiter], [Rabatt], [Zahlungsfrist], [Skontofrist], [Skonto], [PreisGruppe], [FibuKontonummer], [VersandBedingung], [Rabatt_Limit], [Kreditlimit], [UmsatzSteuerID], [SozialversicherungsNr], [Geburtstag], [Nachricht_Bestelleingang_eMail], [Nachricht_Bestelleingang_SMS], [Nachricht_Fehlermeldung_eMail], [Nachricht_Fehlermeldung_SMS], [Nachricht_Wareneingang_eMail], [Nachricht_Wareneingang_SMS], [VorTextNr], [SchlussTextNr], [ZahlBedingNr], [FirmenKunde], [Rechnungskopien], [AbobenachrichtigungspreisKz], [Auto_RechnungsErstellung], [VerkehrsNr], [VerlagsStammNr], [Verlagsauslieferung], [Unsere Kundennummer], [Kontaktperson], [BAG], [VersandArt], [Bestell_Verlagsauslieferung], [Franko ab], [Könemann], [Remissionstage], [Kundendatenblatt_Gedruckt], [Homepage], [Vormerken], [VNAusAdresse], [Bonität], [Jahresguthaben], [AktuellesGuthaben], [Organschaft], [Letzte_Änderung], [VVAAuslieferung], [BestGruppieren], [MitgliedIn], [Mitgliedsnummer], [Anrufen], [AutoBestellung], [AutoBestellung_Zeit], [FormVorlage01], [FormVorlage02], [KundenKartenNr], [ProPositionNeueRg], [LS_OhneBeschreibung], [KeinAbholschein], [IBAN], [BIC], [BücherGilde], [MinBestellwert], [MinBestellAnzahl], [MinBestellwertAktion], [MinBestellAnzahlAktion], [Kunde_deaktiv], [LS_MWSTSatz_Voll], [LS_MWSTSatz_halb], [MaxPosBestellMenge], [MaxPosBestellMengeAktion], [AutoBestellung_ZeitSA], [AuslieferungID], [ModusMinBestWert], [Name3], [Mahnen], [Gegenkonto], [Website], [VerkehrsNrLieferant], [SEPAMandatsreferenz], [AT_SteuerregistrierNr], [AboOhneRabatt], [MinBestellgewicht], [MinBestellgewichtAktion], [RgVierNachkommaStellen], [StaffelRabatt_Aktiv], [Lief_Kalkulationsfaktor], [AnzahlRückgaben], [SummeRückgaben], [Bestellung_AN], [Remission_AN], [Reklamation_AN], [ZusammenSchlussID], [TypID], [BelegArt], [Abbestellung_AN], [DSGVO_Vom], [LieferscheinKopien], [FakturaTyp], [BeiRechnungImmerPdfErstellen], [VKPreisgruppe], [VKPreisgruppenTyp], [GLN], [Meldung], [ExterneBemerkung], [BonAusgabe]
+    FROM Adressen WHERE Gruppe = @AdrToCopy_Gruppe AND Nummer = @AdrToCopy_Nummer
+    IF @CopyKontakte = 1
+        INSERT INTO Telefon (AdrNummer, Bezeichnung, Telefon, AdrGruppe, ZeilenNr, Typ)
+        SELECT @AdrNummerNeu, Bezeichnung, Telefon, AdrGruppe, ZeilenNr, Typ FROM Telefon WHERE AdrGruppe = @AdrToCopy_Gruppe AND AdrNummer = @AdrToCopy_Nummer
+    IF @CopyNotizen = 1
+        INSERT INTO AdressenLogbuch (AdrGruppe, AdrNummer, Datum, Bearbeiter, Erfasser, Bemerkung, Wiedervorlage, WiedervorlageDatum)
+        SELECT AdrGruppe, @AdrNummerNeu, Datum, Bearbeiter, Erfasser, Bemerkung, Wiedervorlage, WiedervorlageDatum FROM AdressenLogbuch WHERE AdrGruppe = @AdrToCopy_Gruppe AND AdrNummer = @AdrToCopy_Nummer
+    IF @CopySelektion = 1
+        INSERT INTO AdressenUserdef (AdrGruppe, AdrNummer, Userdef1, Userdef2, Userdef3, Userdef4, Userdef5, Userdef6, Userdef7, Userdef8, Userdef9, Userdef10, Userdef11, Userdef12)
+        SELECT AdrGruppe, @AdrNummerNeu, Userdef1, Userdef2, Userdef3, Userdef4, Userdef5, Userdef6, Userdef7, Userdef8, Userdef9, Userdef10, Userdef11, Userdef12 FROM AdressenUserdef WHERE AdrGruppe = @AdrToCopy_Gruppe AND AdrNummer = @AdrToCopy_Nummer
+    IF @CopyInteressen = 1
+        INSERT INTO [AdressenInteressen Neu] (AdrGruppe, AdrNr, InteressenID, AdrInterBezID)
+        SELECT AdrGruppe, @AdrNummerNeu, InteressenID, AdrInterBezID FROM [AdressenInteressen Neu] WHERE AdrGruppe = @AdrToCopy_Gruppe AND AdrNr = @AdrToCopy_Nummer
+    IF @CopyHyperlinks = 1
+        INSERT INTO AdressenHyperlinks (AdrGruppe, AdrNummer, Hyperlink, Bezeichnung)
+        SELECT AdrGruppe, @AdrNummerNeu, Hyperlink, Bezeichnung FROM AdressenHyperlinks WHERE AdrGruppe = @AdrToCopy_Gruppe AND AdrNummer = @AdrToCopy_Nummer
+END
+GO
+-- Debitoren_LoadAdressenStatistik (AdrConnect.LoadAdressenStatistik, before the statistics of a
+-- customer are shown or printed): the LiBraS schema keeps no debtor figures to load ahead, so the
+-- statistics are read as they stand.
+CREATE PROCEDURE [dbo].[Debitoren_LoadAdressenStatistik] @KdNr int
+AS
+BEGIN
+    SET NOCOUNT ON
+END
+GO

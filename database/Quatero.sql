@@ -1397,14 +1397,23 @@ GO
 -- Turnover of an address with what is still open of each invoice (DebiVerw_Buchungen, as
 -- DebitorBase.GetOPBetrag), the part of it that is due and the dunning level (as
 -- GetDebitorMahnstufe). IstEigen: the address is charged itself (no VerrechnungMit).
+-- For 071's statistics grid and print: StatistID (the row's ID), Offen1 (the open amount), the
+-- invoice's payment target (Zahlziel, days), its due date (Fällig) and Überfällig (1: due and
+-- still open).
 CREATE VIEW AdressenStatistikView AS
 SELECT s.AdrGruppe, s.AdrNummer, s.Datum, s.Quelle, s.VorgangsTyp, s.VorgangsNr, s.RechnungsNr, s.Netto, s.Brutto, s.Bezeichnung,
+       s.ID AS StatistID, s.VerrechnungMit_AdrGruppe, s.VerrechnungMit_AdrNummer,
+       r.Zahlungsziel AS Zahlziel, DATEADD(day, ISNULL(r.Zahlungsziel, 0), r.RechDatum) AS Fällig,
+       ISNULL((SELECT SUM(b.Betrag) FROM DebiVerw_Buchungen b WHERE b.RechNr = s.RechnungsNr AND b.OPBerechnung = 1), 0) * -1 AS Offen1,
+       CASE WHEN DATEADD(day, ISNULL(r.Zahlungsziel, 0), r.RechDatum) < GETDATE()
+             AND ISNULL((SELECT SUM(b.Betrag) FROM DebiVerw_Buchungen b WHERE b.RechNr = s.RechnungsNr AND b.OPBerechnung = 1), 0) <> 0
+            THEN 1 ELSE 0 END AS Überfällig,
        CASE WHEN ISNULL(s.VerrechnungMit_AdrNummer, 0) = 0 THEN 1 ELSE 0 END AS IstEigen,
        ISNULL((SELECT SUM(b.Betrag) FROM DebiVerw_Buchungen b WHERE b.RechNr = s.RechnungsNr AND b.OPBerechnung = 1), 0) * -1 AS Offen,
        CASE WHEN EXISTS (SELECT r.RechNr FROM DebiVerw_Rechnungen r WHERE r.RechNr = s.RechnungsNr AND DATEADD(day, ISNULL(r.Zahlungsziel, 0), r.RechDatum) < GETDATE())
             THEN ISNULL((SELECT SUM(b.Betrag) FROM DebiVerw_Buchungen b WHERE b.RechNr = s.RechnungsNr AND b.OPBerechnung = 1), 0) * -1 ELSE 0 END AS FälligBetrag,
        (SELECT COUNT(*) FROM DebiVerw_Buchungen b WHERE b.RechNr = s.RechnungsNr AND b.KontoEvrovan = 'Mahngebühr' AND b.Betrag <= 0) AS Mahnstufe
-FROM Adressenstatistik s
+FROM Adressenstatistik s LEFT JOIN DebiVerw_Rechnungen r ON r.RechNr = s.RechnungsNr
 GO
 -- Adr_FreieNummerSuchen (AdrConnect.AdrFreieNummerSuchen): the first number from @SuchNummer on
 -- that no address of the group has.

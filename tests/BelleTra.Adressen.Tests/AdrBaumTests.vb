@@ -119,4 +119,18 @@ Public Class AdrBaumTests
         Assert.Contains("SuchName=Kraft", text)
         Assert.DoesNotContain("Spaeter", text)
     End Sub
+    <Fact>
+    Public Sub Adresse_Kopieren_LegtDieAdresseMitTelefonUndNotizUnterNeuerNummerAn()
+        Dim alt = NeueAdresse("Vorlage")
+        SqlConnect.RunSql("INSERT INTO Telefon (AdrGruppe, AdrNummer, ZeilenNr, Telefon) VALUES (1, " & alt.Nummer & ", 1, '0228 9')")
+        SqlConnect.RunSql("INSERT INTO AdressenLogbuch (AdrGruppe, AdrNummer, Bemerkung) VALUES (1, " & alt.Nummer & ", 'angerufen')")
+
+        Dim kopie As New Adresse(alt.Nummer, AdrGruppe.Kunde)
+        Assert.True(kopie.Kopieren())
+        Assert.NotEqual(alt.Nummer, kopie.Nummer)
+        kopie.Nachlesen()
+        Assert.Equal("Vorlage|Bonn", kopie.SuchName & "|" & kopie.Ort)
+        Assert.Equal("0228 9|angerufen", SqlConnect.GetOneValue("SELECT Telefon FROM Telefon WHERE AdrGruppe=1 AND AdrNummer=" & kopie.Nummer) & "|" &
+                     SqlConnect.GetOneValue("SELECT Bemerkung FROM AdressenLogbuch WHERE AdrGruppe=1 AND AdrNummer=" & kopie.Nummer))
+    End Sub
 End Class

@@ -178,4 +178,27 @@ Public Class AdressenTests
         Assert.Equal("STAPEL B", CStr(stapel.DataTable.Rows.Cast(Of DataRow).Single()("SuchName")))
         Assert.False(CBool(stapel.DataTable.Rows(0)("Auswahl")))
     End Sub
+    <Fact>
+    Public Sub StatistikZeigtDenOffenenBetragDerRechnung()
+        Dim adr As New Adresse With {.Gruppe = AdrGruppe.Kunde}
+        Assert.True(adr.AnlegenLeerSatz())
+        adr.SuchName = "Zahler"
+        adr.Speichern()
+        SqlConnect.RunSql("INSERT INTO Adressenstatistik (AdrGruppe, AdrNummer, Datum, Quelle, VorgangsTyp, RechnungsNr, Netto, Brutto) VALUES (1, " & adr.Nummer & ", '2024-03-01', 1, 1, 'RS4711', 100, 119)")
+        SqlConnect.RunSql("INSERT INTO DebiVerw_Rechnungen (RechNr, KdNr, RechDatum, Zahlungsziel) VALUES ('RS4711', " & adr.Nummer & ", '2024-03-01', 14)")
+        SqlConnect.RunSql("INSERT INTO DebiVerw_Buchungen (KdNr, VorgNr, RechNr, Datum, Betrag, KontoFiBu, KontoEvrovan, OPBerechnung, FiBuGebucht) VALUES (" & adr.Nummer & ", 'V1', 'RS4711', '2024-03-01', -119, '', 'Rechnung', 1, 0), (" & adr.Nummer & ", 'V1', 'RS4711', '2024-03-20', 19, '', 'Zahlung', 1, 0)")
+
+        Dim frm = AdrMain.CreateNeuÖffnen(AdrGruppe.Kunde)
+        Try
+            frm.Show()
+            frm.AdrBaum.ShowDetailForm(adr.Nummer, AdrBaum.AdressDetail.Statistik)
+            Warten()
+            Dim zeile = CType(Feld(frm, "grdStatistik"), DataGridView).Rows(0)
+            Assert.Equal(100.0, CDbl(zeile.Cells("Offen").Value))
+            Assert.Equal(14, CInt(zeile.Cells("Ziel").Value))
+            Assert.True(CBool(zeile.Cells("Überfällig").Value))
+        Finally
+            frm.Close()
+        End Try
+    End Sub
 End Class
