@@ -21,8 +21,8 @@ namespace Quatero.Basis.IxmeTo {
             try {
                 int status = GetComputerNameA(ref lpbuffer, ref lngX);
             } catch (System.Exception e) when (e is DllNotFoundException || e is EntryPointNotFoundException) {
-                // Where kernel32 can't be had, the framework names the computer.
-                return Environment.MachineName;
+                // Where kernel32 can't be had, the framework names the computer, cut to the buffer's 15 characters.
+                return Strings.Left(Environment.MachineName, (int)lngX - 1);
             }
             return Strings.Left(lpbuffer, (int)lngX);
         }
