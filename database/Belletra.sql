@@ -2412,3 +2412,540 @@ BEGIN
     SET NOCOUNT ON
 END
 GO
+GO
+-- Statistik_TagesUmsätze (Get_TagesUmsätze_Tag/_Woche/_Monat/_Jahr, Storeds.Get_TagesDaten ... in 026, window 080):
+-- the turnover of each day (@Periode 'T'), week (Monday to Sunday, 'W'), month ('M') or year ('J') from @VonDatum
+-- to @BisDatum against the same period a year before (weeks: 52 weeks before, so weekdays match). @UmsatzArt is
+-- Storeds.eUmsatzArt with a leading zero: tens 1 the till (KassenVorgänge, VorgangsArt 1, receipt neither parked nor
+-- cancelled; line total Gesamt, VAT code MWSt 1 full / 2 reduced / else none), 2 the booked invoices (KleinteilKopf
+-- Art 1/3/6, not cancelled; Stueck * VK1, VAT code of the article), 99 both; units 1 all lines, 2 stock sales, 3
+-- special orders (till lines with a customer order number; invoice lines carry none), 4 subscriptions (neither
+-- table marks them, so none). With @BisAktTag the last week or month ends at @BisDatum, and so does its comparison.
+CREATE PROCEDURE [dbo].[Statistik_TagesUmsätze] @Periode NVARCHAR(1), @VonDatum DATETIME, @BisDatum DATETIME,
+    @UmsatzArt NVARCHAR(10), @BisAktTag BIT = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Art INT = CAST(@UmsatzArt AS INT)
+    DECLARE @Kanal INT = @Art / 10
+    DECLARE @Teil INT = @Art % 10
+    DECLARE @Von DATETIME = DATEADD(day, DATEDIFF(day, 0, @VonDatum), 0)
+    DECLARE @Bis DATETIME = DATEADD(day, DATEDIFF(day, 0, @BisDatum), 0)
+    IF @Periode = 'W' SET @Von = DATEADD(day, 1 - DATEPART(dw, @Von), @Von)
+    IF @Periode = 'M' SET @Von = DATEADD(day, 1 - DAY(@Von), @Von)
+    IF @Periode = 'J' SET @Von = DATEADD(day, 1 - DATEPART(dy, @Von), @Von)
+    CREATE TABLE #Perioden (ID INT, VonDatum DATETIME, BisDatum DATETIME, VonDatum_VorJahr DATETIME, BisDatum_VorJahr DATETIME)
+    DECLARE @ID INT = 1
+    DECLARE @Ende DATETIME
+    DECLARE @VJ DATETIME
+    WHILE @Von <= @Bis
+    BEGIN
+        SET @Ende = CASE @Periode WHEN 'W' THEN DATEADD(day, 6, @Von) WHEN 'M' THEN DATEADD(day, -1, DATEADD(month, 1, @Von))
+            WHEN 'J' THEN DATEADD(day, -1, DATEADD(year, 1, @Von)) ELSE @Von END
+        IF @BisAktTag = 1 AND @Ende > @Bis SET @Ende = @Bis
+        SET @VJ = CASE WHEN @Periode = 'W' THEN DATEADD(day, -364, @Von) ELSE DATEADD(year, -1, @Von) END
+        INSERT INTO #Perioden (ID, VonDatum, BisDatum, VonDatum_VorJahr, BisDatum_VorJahr)
+        VALUES (@ID, @Von, @Ende, @VJ, DATEADD(day, DATEDIFF(day, @Von, @Ende), @VJ))
+        SET @ID = @ID + 1
+        SET @Von = DATEADD(day, 1, CASE @Periode WHEN 'W' THEN DATEADD(day, 6, @Von) WHEN 'M' THEN DATEADD(day, -1, DATEADD(month, 1, @Von))
+            WHEN 'J' THEN DATEADD(day, -1, DATEADD(year, 1, @Von)) ELSE @Von END)
+    END
+    SELECT x.*, x.Stueck - x.Stueck_VorJahr AS Diff_Stueck, x.Umsatz_Null - x.Umsatz_Null_VorJahr AS Diff_Umsatz_Null,
+        x.Umsatz_Halb - x.Umsatz_Halb_VorJahr AS Diff_Umsatz_Halb, x.Umsatz_Voll - x.Umsatz_Voll_VorJahr AS Diff_Umsatz_Voll,
+        x.Umsatz_Gesamt - x.Umsatz_Gesamt_VorJahr AS Diff_Umsatz_Gesamt,
+        (x.Stueck - x.Stueck_VorJahr) * 100 / NULLIF(x.Stueck_VorJahr, 0) AS Diff_Stueck_Prozent,
+        (x.Umsatz_Null - x.Umsatz_Null_VorJahr) * 100 / NULLIF(x.Umsatz_Null_VorJahr, 0) AS Diff_Umsatz_Null_Prozent,
+        (x.Umsatz_Halb - x.Umsatz_Halb_VorJahr) * 100 / NULLIF(x.Umsatz_Halb_VorJahr, 0) AS Diff_Umsatz_Halb_Prozent,
+        (x.Umsatz_Voll - x.Umsatz_Voll_VorJahr) * 100 / NULLIF(x.Umsatz_Voll_VorJahr, 0) AS Diff_Umsatz_Voll_Prozent,
+        (x.Umsatz_Gesamt - x.Umsatz_Gesamt_VorJahr) * 100 / NULLIF(x.Umsatz_Gesamt_VorJahr, 0) AS Diff_Umsatz_Gesamt_Prozent
+    FROM (SELECT p.ID, @UmsatzArt AS UmsatzArt, p.VonDatum AS Datum, DATEPART(dw, p.VonDatum) AS WochenTag, MONTH(p.VonDatum) AS Monat,
+            YEAR(p.VonDatum) AS Jahr, p.VonDatum, p.BisDatum, p.VonDatum_VorJahr AS Datum_VorJahr, DATEPART(dw, p.VonDatum_VorJahr) AS WochenTag_VorJahr,
+            MONTH(p.VonDatum_VorJahr) AS Monat_VorJahr, YEAR(p.VonDatum_VorJahr) AS Jahr_VorJahr, p.VonDatum_VorJahr, p.BisDatum_VorJahr,
+            ISNULL(SUM(CASE WHEN u.VorJahr = 0 THEN u.Stueck END), 0) AS Stueck,
+            ISNULL(SUM(CASE WHEN u.VorJahr = 0 THEN u.Betrag END), 0) AS Umsatz_Gesamt,
+            ISNULL(SUM(CASE WHEN u.VorJahr = 0 AND u.MWSt NOT IN ('1', '2') THEN u.Betrag END), 0) AS Umsatz_Null,
+            ISNULL(SUM(CASE WHEN u.VorJahr = 0 AND u.MWSt = '2' THEN u.Betrag END), 0) AS Umsatz_Halb,
+            ISNULL(SUM(CASE WHEN u.VorJahr = 0 AND u.MWSt = '1' THEN u.Betrag END), 0) AS Umsatz_Voll,
+            ISNULL(SUM(CASE WHEN u.VorJahr = 1 THEN u.Stueck END), 0) AS Stueck_VorJahr,
+            ISNULL(SUM(CASE WHEN u.VorJahr = 1 THEN u.Betrag END), 0) AS Umsatz_Gesamt_VorJahr,
+            ISNULL(SUM(CASE WHEN u.VorJahr = 1 AND u.MWSt NOT IN ('1', '2') THEN u.Betrag END), 0) AS Umsatz_Null_VorJahr,
+            ISNULL(SUM(CASE WHEN u.VorJahr = 1 AND u.MWSt = '2' THEN u.Betrag END), 0) AS Umsatz_Halb_VorJahr,
+            ISNULL(SUM(CASE WHEN u.VorJahr = 1 AND u.MWSt = '1' THEN u.Betrag END), 0) AS Umsatz_Voll_VorJahr
+        FROM #Perioden p
+        LEFT JOIN (SELECT q.ID, CASE WHEN s.Datum >= q.VonDatum THEN 0 ELSE 1 END AS VorJahr, s.Stueck, s.Betrag, s.MWSt
+              FROM #Perioden q
+              JOIN (SELECT b.Datum, ISNULL(v.Menge, 0) AS Stueck, ISNULL(v.Gesamt, 0) AS Betrag, ISNULL(v.MWSt, '0') AS MWSt
+                    FROM KassenVorgänge v JOIN KassenBelege b ON b.KassenNr = v.KassenNr AND b.BelegNr = v.BelegNr
+                    WHERE @Kanal IN (1, 9) AND v.VorgangsArt = 1 AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0
+                      AND (@Teil IN (1, 9) OR (@Teil = 2 AND ISNULL(v.ReservierungsNummer, '') = '') OR (@Teil = 3 AND ISNULL(v.ReservierungsNummer, '') <> ''))
+                    UNION ALL
+                    SELECT k.RechungsDatum, ISNULL(e.Stueck, 0), ISNULL(e.Stueck, 0) * ISNULL(e.VK1, 0), ISNULL(a.MWST, '0')
+                    FROM Kleinteilelemente e JOIN KleinteilKopf k ON k.Nummer = e.KopfNummer LEFT JOIN Artikel a ON a.Artikelident = e.Artikelnummer
+                    WHERE @Kanal IN (2, 9) AND @Teil IN (1, 2, 9) AND k.Inaktiv <> 0 AND k.Art IN (1, 3, 6)
+                      AND k.Nummer NOT IN (SELECT Nummer FROM KleinteilKopf_Storno)) s
+                ON (s.Datum >= q.VonDatum AND s.Datum < DATEADD(day, 1, q.BisDatum))
+                OR (s.Datum >= q.VonDatum_VorJahr AND s.Datum < DATEADD(day, 1, q.BisDatum_VorJahr))) u ON u.ID = p.ID
+        GROUP BY p.ID, p.VonDatum, p.BisDatum, p.VonDatum_VorJahr, p.BisDatum_VorJahr) x
+    ORDER BY x.ID
+    DROP TABLE #Perioden
+END
+GO
+CREATE PROCEDURE [dbo].[Get_TagesUmsätze_Tag] @VonDatum DATETIME, @BisDatum DATETIME, @UmsatzArt NVARCHAR(10)
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC [Statistik_TagesUmsätze] 'T', @VonDatum, @BisDatum, @UmsatzArt, 0
+END
+GO
+CREATE PROCEDURE [dbo].[Get_TagesUmsätze_Woche] @VonDatum DATETIME, @BisDatum DATETIME, @UmsatzArt NVARCHAR(10), @BisAktTag BIT = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC [Statistik_TagesUmsätze] 'W', @VonDatum, @BisDatum, @UmsatzArt, @BisAktTag
+END
+GO
+CREATE PROCEDURE [dbo].[Get_TagesUmsätze_Monat] @VonDatum DATETIME, @BisDatum DATETIME, @UmsatzArt NVARCHAR(10), @BisAktTag BIT = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC [Statistik_TagesUmsätze] 'M', @VonDatum, @BisDatum, @UmsatzArt, @BisAktTag
+END
+GO
+CREATE PROCEDURE [dbo].[Get_TagesUmsätze_Jahr] @VonDatum DATETIME, @BisDatum DATETIME, @UmsatzArt NVARCHAR(10)
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC [Statistik_TagesUmsätze] 'J', @VonDatum, @BisDatum, @UmsatzArt, 0
+END
+GO
+GO
+-- Umsätze_Ermitteln_WarenGrp (Storeds.Get_WarenGruppen_Verkauf in 026): the sales per goods group from @VonDatum to
+-- @BisDatum (whole days) of the articles inside the group, group-index, publisher and ISBN ranges ('*' = open), of one
+-- customer (@VonKunde above 0) or all: till lines (as in Statistik_TagesUmsätze), booked invoices and, with
+-- @MitLieferscheinUmsatz, delivery notes (KleinteilKopf Art 2, by Erfassungsdatum), each channel when its flag is set.
+-- Sorting, summing and the invoice-kind option are taken and not used: one row per group, ordered by group.
+CREATE PROCEDURE [dbo].[Umsätze_Ermitteln_WarenGrp] @VonDatum DATETIME, @BisDatum DATETIME,
+    @VonWarenGruppenIndex NVARCHAR(50) = '*', @BisWarenGruppenIndex NVARCHAR(50) = '*', @VonWarenGruppe NVARCHAR(50) = '*',
+    @BisWarenGruppe NVARCHAR(50) = '*', @VonVerlag NVARCHAR(255) = '*', @BisVerlag NVARCHAR(255) = '*', @VonISBN NVARCHAR(50) = '*',
+    @BisISBN NVARCHAR(50) = '*', @VonKunde INT = -1, @Sortierung NVARCHAR(255) = '*', @WerteAufsummieren BIT = 1,
+    @NurGesamtUmsatzBerechnen BIT = 1, @OptionaleRechnungsArt INT = -1, @MitKassenUmsatz BIT = 1, @MitRechnungsUmsatz BIT = 1,
+    @MitLieferscheinUmsatz BIT = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT a.Warengruppe, w.Bezeichnung, SUM(s.Stueck) AS Stueck, SUM(CASE WHEN s.MWSt NOT IN ('1', '2') THEN s.Betrag ELSE 0 END) AS Umsatz_Null,
+        SUM(CASE WHEN s.MWSt = '2' THEN s.Betrag ELSE 0 END) AS Umsatz_Halb, SUM(CASE WHEN s.MWSt = '1' THEN s.Betrag ELSE 0 END) AS Umsatz_Voll,
+        SUM(s.Betrag) AS Umsatz
+    FROM (SELECT v.ArtikelIdent, ISNULL(v.Menge, 0) AS Stueck, ISNULL(v.Gesamt, 0) AS Betrag, ISNULL(v.MWSt, '0') AS MWSt
+          FROM KassenVorgänge v JOIN KassenBelege b ON b.KassenNr = v.KassenNr AND b.BelegNr = v.BelegNr
+          WHERE @MitKassenUmsatz = 1 AND v.VorgangsArt = 1 AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0
+            AND b.Datum >= @VonDatum AND b.Datum < DATEADD(day, 1, @BisDatum) AND (@VonKunde <= 0 OR b.AdrNummer = @VonKunde)
+          UNION ALL
+          SELECT e.Artikelnummer, ISNULL(e.Stueck, 0), ISNULL(e.Stueck, 0) * ISNULL(e.VK1, 0), ISNULL(x.MWST, '0')
+          FROM Kleinteilelemente e JOIN KleinteilKopf k ON k.Nummer = e.KopfNummer LEFT JOIN Artikel x ON x.Artikelident = e.Artikelnummer
+          WHERE k.Nummer NOT IN (SELECT Nummer FROM KleinteilKopf_Storno) AND (@VonKunde <= 0 OR k.KundenNummer = @VonKunde)
+            AND ((@MitRechnungsUmsatz = 1 AND k.Inaktiv <> 0 AND k.Art IN (1, 3, 6) AND k.RechungsDatum >= @VonDatum AND k.RechungsDatum < DATEADD(day, 1, @BisDatum))
+              OR (@MitLieferscheinUmsatz = 1 AND k.Art = 2 AND k.Erfassungsdatum >= @VonDatum AND k.Erfassungsdatum < DATEADD(day, 1, @BisDatum)))) s
+    JOIN Artikel a ON a.Artikelident = s.ArtikelIdent
+    LEFT JOIN Warengruppen w ON w.Warengruppe = a.Warengruppe
+    WHERE (@VonWarenGruppe = '*' OR a.Warengruppe >= @VonWarenGruppe) AND (@BisWarenGruppe = '*' OR a.Warengruppe <= @BisWarenGruppe)
+      AND (@VonWarenGruppenIndex = '*' OR a.WarGrIndex >= @VonWarenGruppenIndex) AND (@BisWarenGruppenIndex = '*' OR a.WarGrIndex <= @BisWarenGruppenIndex)
+      AND (@VonVerlag = '*' OR a.Verlag >= @VonVerlag) AND (@BisVerlag = '*' OR a.Verlag <= @BisVerlag)
+      AND (@VonISBN = '*' OR a.ISBN >= @VonISBN) AND (@BisISBN = '*' OR a.ISBN <= @BisISBN)
+    GROUP BY a.Warengruppe, w.Bezeichnung
+    ORDER BY a.Warengruppe
+END
+GO
+-- Einkauf_Ermitteln_Lieferant_DurchEK / Einkauf_Ermitteln_WarenGrp_DurchEK (Storeds.Get_Lieferanten_Einkauf /
+-- Get_WarenGruppen_Einkauf in 026): the purchases per supplier (name from its address, group 3) or per goods group:
+-- the order lines delivered from @VonDatum to @BisDatum (whole days; Artikel_LieferantBestellungen_Details by
+-- ErledigtDatum, Menge * Einzelpreis less Rabatt %) of the articles inside the ranges ('*' = open), of one supplier
+-- (@VonLieferant above 0) or all; EKMenge, Einkauf and the average price DurchEK. The chief-desk options of the
+-- group query (@ProgID, @AuswertungNr, @StatistikID, @FeldNrInChefDetail, @Sortierung) are taken and not used:
+-- the result is always the select.
+CREATE PROCEDURE [dbo].[Einkauf_Ermitteln_Lieferant_DurchEK] @VonDatum DATETIME, @BisDatum DATETIME,
+    @VonWarenGruppenIndex NVARCHAR(50) = '*', @BisWarenGruppenIndex NVARCHAR(50) = '*', @VonWarenGruppe NVARCHAR(50) = '*',
+    @BisWarenGruppe NVARCHAR(50) = '*', @VonVerlag NVARCHAR(255) = '*', @BisVerlag NVARCHAR(255) = '*', @VonISBN NVARCHAR(50) = '*',
+    @BisISBN NVARCHAR(50) = '*', @VonLieferant INT = -1
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT x.*, x.Einkauf / NULLIF(x.EKMenge, 0) AS DurchEK
+    FROM (SELECT k.LieferantNr AS LieferantNummer, MAX(ISNULL(l.SuchName, l.Name1)) AS LieferantName, SUM(ISNULL(d.Menge, 0)) AS EKMenge,
+            SUM(ISNULL(d.Menge, 0) * ISNULL(d.Einzelpreis, 0) * (100 - ISNULL(d.Rabatt, 0)) / 100) AS Einkauf
+        FROM Artikel_LieferantBestellungen_Details d
+        JOIN Artikel_LieferantBestellungen k ON k.VorgangNr = d.VorgangNr
+        JOIN Artikel a ON a.Artikelident = d.Artikelident
+        LEFT JOIN Adressen l ON l.Gruppe = 3 AND l.Nummer = k.LieferantNr
+        WHERE d.ErledigtDatum >= @VonDatum AND d.ErledigtDatum < DATEADD(day, 1, @BisDatum) AND (@VonLieferant <= 0 OR k.LieferantNr = @VonLieferant)
+          AND (@VonWarenGruppe = '*' OR a.Warengruppe >= @VonWarenGruppe) AND (@BisWarenGruppe = '*' OR a.Warengruppe <= @BisWarenGruppe)
+          AND (@VonWarenGruppenIndex = '*' OR a.WarGrIndex >= @VonWarenGruppenIndex) AND (@BisWarenGruppenIndex = '*' OR a.WarGrIndex <= @BisWarenGruppenIndex)
+          AND (@VonVerlag = '*' OR a.Verlag >= @VonVerlag) AND (@BisVerlag = '*' OR a.Verlag <= @BisVerlag)
+          AND (@VonISBN = '*' OR a.ISBN >= @VonISBN) AND (@BisISBN = '*' OR a.ISBN <= @BisISBN)
+        GROUP BY k.LieferantNr) x
+    ORDER BY x.LieferantNummer
+END
+GO
+CREATE PROCEDURE [dbo].[Einkauf_Ermitteln_WarenGrp_DurchEK] @ProgID NVARCHAR(255) = '', @AuswertungNr INT = 0, @StatistikID INT = 0,
+    @VonDatum DATETIME, @BisDatum DATETIME,
+    @VonWarenGruppenIndex NVARCHAR(50) = '*', @BisWarenGruppenIndex NVARCHAR(50) = '*', @VonWarenGruppe NVARCHAR(50) = '*',
+    @BisWarenGruppe NVARCHAR(50) = '*', @VonVerlag NVARCHAR(255) = '*', @BisVerlag NVARCHAR(255) = '*', @VonISBN NVARCHAR(50) = '*',
+    @BisISBN NVARCHAR(50) = '*', @VonLieferant INT = -1, @Sortierung NVARCHAR(255) = '*', @ErgebnisAlsSelect BIT = 1, @FeldNrInChefDetail INT = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT x.*, x.Einkauf / NULLIF(x.EKMenge, 0) AS DurchEK
+    FROM (SELECT a.Warengruppe, MAX(w.Bezeichnung) AS Bezeichnung, SUM(ISNULL(d.Menge, 0)) AS EKMenge,
+            SUM(ISNULL(d.Menge, 0) * ISNULL(d.Einzelpreis, 0) * (100 - ISNULL(d.Rabatt, 0)) / 100) AS Einkauf
+        FROM Artikel_LieferantBestellungen_Details d
+        JOIN Artikel_LieferantBestellungen k ON k.VorgangNr = d.VorgangNr
+        JOIN Artikel a ON a.Artikelident = d.Artikelident
+        LEFT JOIN Warengruppen w ON w.Warengruppe = a.Warengruppe
+        WHERE d.ErledigtDatum >= @VonDatum AND d.ErledigtDatum < DATEADD(day, 1, @BisDatum) AND (@VonLieferant <= 0 OR k.LieferantNr = @VonLieferant)
+          AND (@VonWarenGruppe = '*' OR a.Warengruppe >= @VonWarenGruppe) AND (@BisWarenGruppe = '*' OR a.Warengruppe <= @BisWarenGruppe)
+          AND (@VonWarenGruppenIndex = '*' OR a.WarGrIndex >= @VonWarenGruppenIndex) AND (@BisWarenGruppenIndex = '*' OR a.WarGrIndex <= @BisWarenGruppenIndex)
+          AND (@VonVerlag = '*' OR a.Verlag >= @VonVerlag) AND (@BisVerlag = '*' OR a.Verlag <= @BisVerlag)
+          AND (@VonISBN = '*' OR a.ISBN >= @VonISBN) AND (@BisISBN = '*' OR a.ISBN <= @BisISBN)
+        GROUP BY a.Warengruppe) x
+    ORDER BY x.Warengruppe
+END
+GO
+GO
+-- Kasse_BelegeBeiStartPlausiCheck (AbschlussDaten.BelegOhneAbschlussAufPlausiChecken in 018, at the till's start in
+-- 021): the receipts of register @KassenNr not yet in a closing (neither parked nor cancelled, no closing receipt)
+-- whose lines (KassenVorgänge.Gesamt) and payments (Kassenzahlungen.ZahlungsBetrag) differ by more than a cent, as a
+-- sale broken off leaves them. @OUT_BelegNr is the first such receipt, @OUT_Ergebnis tells of it (with
+-- @NurEinenFehlerSuchen = 0 of each, up to 500 characters); both stay empty (0) when all receipts agree.
+CREATE PROCEDURE [dbo].[Kasse_BelegeBeiStartPlausiCheck] @KassenNr INT, @NurEinenFehlerSuchen BIT = 1,
+    @OUT_Ergebnis NVARCHAR(500) = '' OUTPUT, @OUT_BelegNr INT = 0 OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    SET @OUT_Ergebnis = ''
+    SET @OUT_BelegNr = 0
+    CREATE TABLE #Fehler (BelegNr INT, Positionen FLOAT, Zahlungen FLOAT)
+    INSERT INTO #Fehler (BelegNr, Positionen, Zahlungen)
+    SELECT x.BelegNr, x.Positionen, x.Zahlungen
+    FROM (SELECT b.BelegNr, ISNULL((SELECT SUM(v.Gesamt) FROM KassenVorgänge v WHERE v.KassenNr = b.KassenNr AND v.BelegNr = b.BelegNr), 0) AS Positionen,
+            ISNULL((SELECT SUM(z.ZahlungsBetrag) FROM Kassenzahlungen z WHERE z.KassenNr = b.KassenNr AND z.BelegNr = b.BelegNr), 0) AS Zahlungen
+        FROM KassenBelege b
+        WHERE b.KassenNr = @KassenNr AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0 AND ISNULL(b.AbschlussGebucht, 0) = 0
+          AND ISNULL(b.Beleg_VorgangsArt, '') <> '99') x
+    WHERE ABS(x.Positionen - x.Zahlungen) > 0.01
+    DECLARE @Nr INT = (SELECT MIN(BelegNr) FROM #Fehler)
+    SET @OUT_BelegNr = ISNULL(@Nr, 0)
+    WHILE @Nr IS NOT NULL
+    BEGIN
+        SET @OUT_Ergebnis = LEFT(@OUT_Ergebnis + (SELECT 'Kasse ' + CAST(@KassenNr AS NVARCHAR(10)) + ', Beleg ' + CAST(BelegNr AS NVARCHAR(10))
+            + ': Positionen ' + CAST(ROUND(Positionen, 2) AS NVARCHAR(20)) + ' €, Zahlungen ' + CAST(ROUND(Zahlungen, 2) AS NVARCHAR(20)) + ' €' + CHAR(13) + CHAR(10)
+            FROM #Fehler WHERE BelegNr = @Nr), 500)
+        SET @Nr = CASE WHEN @NurEinenFehlerSuchen = 1 THEN NULL ELSE (SELECT MIN(BelegNr) FROM #Fehler WHERE BelegNr > @Nr) END
+    END
+    DROP TABLE #Fehler
+END
+GO
+-- Kasse_BelegePlausiCheck (AbschlussDaten.KasseAufPlausiPrüfen in 018, before a closing in 021): the receipts of
+-- register @KassenNr after @VonDatum up to @BisDatum: the sums of their lines and payments, the last receipt number
+-- and the one a gapless run from the first would end at, and the number of receipts in the receipt, line and payment
+-- tables (the sums and counts without parked or cancelled receipts).
+CREATE PROCEDURE [dbo].[Kasse_BelegePlausiCheck] @KassenNr INT, @VonDatum DATETIME, @BisDatum DATETIME
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT ISNULL((SELECT SUM(v.Gesamt) FROM KassenVorgänge v JOIN KassenBelege b ON b.KassenNr = v.KassenNr AND b.BelegNr = v.BelegNr
+            WHERE b.KassenNr = @KassenNr AND b.Datum > @VonDatum AND b.Datum <= @BisDatum AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0), 0) AS SummeVKPositionen,
+        ISNULL((SELECT SUM(z.ZahlungsBetrag) FROM Kassenzahlungen z JOIN KassenBelege b ON b.KassenNr = z.KassenNr AND b.BelegNr = z.BelegNr
+            WHERE b.KassenNr = @KassenNr AND b.Datum > @VonDatum AND b.Datum <= @BisDatum AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0), 0) AS SummeZahlungen,
+        (SELECT MAX(BelegNr) FROM KassenBelege WHERE KassenNr = @KassenNr AND Datum > @VonDatum AND Datum <= @BisDatum) AS EndBelegNr,
+        (SELECT MIN(BelegNr) + COUNT(*) - 1 FROM KassenBelege WHERE KassenNr = @KassenNr AND Datum > @VonDatum AND Datum <= @BisDatum) AS ErrechneteEndBelegNr,
+        (SELECT COUNT(*) FROM KassenBelege b WHERE b.KassenNr = @KassenNr AND b.Datum > @VonDatum AND b.Datum <= @BisDatum
+            AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0) AS AnzahlInBelegTabelle_OS,
+        (SELECT COUNT(*) FROM KassenBelege b WHERE b.KassenNr = @KassenNr AND b.Datum > @VonDatum AND b.Datum <= @BisDatum
+            AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0
+            AND EXISTS (SELECT 1 FROM KassenVorgänge v WHERE v.KassenNr = b.KassenNr AND v.BelegNr = b.BelegNr)) AS AnzahlInVorgaengeTabelle_OS,
+        (SELECT COUNT(*) FROM Kassenzahlungen z JOIN KassenBelege b ON b.KassenNr = z.KassenNr AND b.BelegNr = z.BelegNr
+            WHERE b.KassenNr = @KassenNr AND b.Datum > @VonDatum AND b.Datum <= @BisDatum AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0) AS AnzahlInZahlungenTabelle_OS
+END
+GO
+-- KassenAbschlussDaten: the special receipts of a register's closing (second page of the closing print,
+-- clsKassenAbschlussSonderDruck in 030 reads them by KassenNr), filled by Kasse_Daten_BelegSeiteZwei_Erzeugen.
+IF OBJECT_ID(N'dbo.KassenAbschlussDaten') IS NULL
+CREATE TABLE [dbo].[KassenAbschlussDaten] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [KassenNr] INT NOT NULL, [BelegNr] INT NOT NULL, [LfdNummer] INT NULL,
+    [Datum] DATETIME NULL, [KassiererNummer] INT NULL, [VorgangsArt] INT NULL, [ArtikelNummer] NVARCHAR(MAX) NULL,
+    [Bezeichnung] NVARCHAR(MAX) NULL, [Menge] FLOAT NULL, [Betrag] FLOAT NULL, [MWSt] NVARCHAR(1) NULL, [Storniert] BIT NULL,
+    [StornoBemerkung] NVARCHAR(MAX) NULL)
+GO
+-- Kasse_Daten_BelegSeiteZwei_Erzeugen (AbschlussDatenAufbereiten.KassenAbschlussDatenFuellenZweiteSeite in 018, before
+-- the closing is printed): KassenAbschlussDaten of register @IN_KassenNr anew with the lines of its receipts from
+-- @IN_VonDatum to @IN_BisDatum (of one cashier when @IN_KassiererNr is above 0; parked ones left out) that are no
+-- plain article sale (invoice, delivery note, voucher, deposit, payout, payment in) or stand on a cancelled receipt.
+-- The register's vouchers are in its own tables here (GutscheinOnline in 056), so @IN_IsOnlineGutschein changes nothing.
+CREATE PROCEDURE [dbo].[Kasse_Daten_BelegSeiteZwei_Erzeugen] @IN_KassenNr INT, @IN_KassiererNr INT = -1, @IN_VonDatum DATETIME,
+    @IN_BisDatum DATETIME, @IN_IsOnlineGutschein BIT = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM KassenAbschlussDaten WHERE KassenNr = @IN_KassenNr
+    INSERT INTO KassenAbschlussDaten (KassenNr, BelegNr, LfdNummer, Datum, KassiererNummer, VorgangsArt, ArtikelNummer, Bezeichnung, Menge, Betrag, MWSt, Storniert, StornoBemerkung)
+    SELECT b.KassenNr, b.BelegNr, v.LfdNummer, b.Datum, b.KassiererNummer, v.VorgangsArt, v.ArtikelNummer, CAST(v.Bezeichnung AS NVARCHAR(MAX)),
+        v.Menge, v.Gesamt, v.MWSt, ISNULL(b.Storno, 0), b.StornoBemerkung
+    FROM KassenVorgänge v JOIN KassenBelege b ON b.KassenNr = v.KassenNr AND b.BelegNr = v.BelegNr
+    WHERE b.KassenNr = @IN_KassenNr AND b.Datum >= @IN_VonDatum AND b.Datum <= @IN_BisDatum AND ISNULL(b.Geparkt, 0) = 0
+      AND (ISNULL(@IN_KassiererNr, -1) <= 0 OR b.KassiererNummer = @IN_KassiererNr)
+      AND (ISNULL(v.VorgangsArt, 0) <> 1 OR ISNULL(b.Storno, 0) = 1)
+END
+GO
+-- Statistik_BesorgungsUmsätzeErmitteln (AbschlussDaten.Get_BesorgungsUmsatz in 018): the special-order turnover from
+-- @VonDatum to @BisDatum of the registers @VonKasse to @BisKasse (till article lines with a customer order number,
+-- receipts neither parked nor cancelled) in @KasseBesorgung; the invoice lines carry no order mark, so
+-- @RechnungBesorgung is 0.
+CREATE PROCEDURE [dbo].[Statistik_BesorgungsUmsätzeErmitteln] @VonDatum DATETIME, @BisDatum DATETIME, @VonKasse INT, @BisKasse INT,
+    @KasseBesorgung FLOAT = 0 OUTPUT, @RechnungBesorgung FLOAT = 0 OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    SET @KasseBesorgung = ISNULL((SELECT SUM(v.Gesamt) FROM KassenVorgänge v JOIN KassenBelege b ON b.KassenNr = v.KassenNr AND b.BelegNr = v.BelegNr
+        WHERE b.KassenNr >= @VonKasse AND (b.KassenNr <= @BisKasse OR @BisKasse < @VonKasse) AND b.Datum >= @VonDatum AND b.Datum <= @BisDatum
+          AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0 AND v.VorgangsArt = 1 AND ISNULL(v.ReservierungsNummer, '') <> ''), 0)
+    SET @RechnungBesorgung = 0
+END
+GO
+-- Kasse_KundenStunden (the customers-per-hour bars of the closing statistics and the financial report in 021): the
+-- receipts (customers) of the registers @IN_KassenNr to @IN_Bis_KassenNr from @IN_VonDatum to @IN_BisDatum, neither
+-- parked nor cancelled, counted by the hour of the day they were made in, 08 to 20 o'clock.
+CREATE PROCEDURE [dbo].[Kasse_KundenStunden] @IN_KassenNr INT, @IN_Bis_KassenNr INT, @IN_VonDatum DATETIME, @IN_BisDatum DATETIME,
+    @Uhr_08 INT = 0 OUTPUT, @Uhr_09 INT = 0 OUTPUT, @Uhr_10 INT = 0 OUTPUT, @Uhr_11 INT = 0 OUTPUT, @Uhr_12 INT = 0 OUTPUT,
+    @Uhr_13 INT = 0 OUTPUT, @Uhr_14 INT = 0 OUTPUT, @Uhr_15 INT = 0 OUTPUT, @Uhr_16 INT = 0 OUTPUT, @Uhr_17 INT = 0 OUTPUT,
+    @Uhr_18 INT = 0 OUTPUT, @Uhr_19 INT = 0 OUTPUT, @Uhr_20 INT = 0 OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    CREATE TABLE #Stunden (Stunde INT, Anzahl INT)
+    INSERT INTO #Stunden (Stunde, Anzahl)
+    SELECT DATEPART(hour, b.Datum), COUNT(*) FROM KassenBelege b
+    WHERE b.KassenNr >= @IN_KassenNr AND b.KassenNr <= @IN_Bis_KassenNr AND b.Datum >= @IN_VonDatum AND b.Datum <= @IN_BisDatum
+      AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0
+    GROUP BY DATEPART(hour, b.Datum)
+    SET @Uhr_08 = ISNULL((SELECT Anzahl FROM #Stunden WHERE Stunde = 8), 0)
+    SET @Uhr_09 = ISNULL((SELECT Anzahl FROM #Stunden WHERE Stunde = 9), 0)
+    SET @Uhr_10 = ISNULL((SELECT Anzahl FROM #Stunden WHERE Stunde = 10), 0)
+    SET @Uhr_11 = ISNULL((SELECT Anzahl FROM #Stunden WHERE Stunde = 11), 0)
+    SET @Uhr_12 = ISNULL((SELECT Anzahl FROM #Stunden WHERE Stunde = 12), 0)
+    SET @Uhr_13 = ISNULL((SELECT Anzahl FROM #Stunden WHERE Stunde = 13), 0)
+    SET @Uhr_14 = ISNULL((SELECT Anzahl FROM #Stunden WHERE Stunde = 14), 0)
+    SET @Uhr_15 = ISNULL((SELECT Anzahl FROM #Stunden WHERE Stunde = 15), 0)
+    SET @Uhr_16 = ISNULL((SELECT Anzahl FROM #Stunden WHERE Stunde = 16), 0)
+    SET @Uhr_17 = ISNULL((SELECT Anzahl FROM #Stunden WHERE Stunde = 17), 0)
+    SET @Uhr_18 = ISNULL((SELECT Anzahl FROM #Stunden WHERE Stunde = 18), 0)
+    SET @Uhr_19 = ISNULL((SELECT Anzahl FROM #Stunden WHERE Stunde = 19), 0)
+    SET @Uhr_20 = ISNULL((SELECT Anzahl FROM #Stunden WHERE Stunde = 20), 0)
+    DROP TABLE #Stunden
+END
+GO
+GO
+-- System_ProgLog: the program's log (Quatero.Basis.ProgLog), written by the LiBraS parts too (e.g. each GDPR
+-- deletion in 020); as in database/Quatero.sql.
+IF OBJECT_ID(N'dbo.System_ProgLog') IS NULL
+CREATE TABLE System_ProgLog (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Modul] nvarchar(25) NULL, [Beschreibung] nvarchar(1000) NULL,
+    [Wichtigkeit] int NULL, [Datum] datetime NULL, [Benutzer] int NULL)
+GO
+-- Chef_desk_detail: rows of an evaluation per installation (ProgID); the GDPR check (AdrDSGVO in 020) lists the
+-- customers found under ProgID 'DSGVO' (AuswertungNr 1 to delete, 2 to set inactive).
+IF OBJECT_ID(N'dbo.Chef_desk_detail') IS NULL
+CREATE TABLE [dbo].[Chef_desk_detail] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProgID] NVARCHAR(255) NULL, [AuswertungNr] INT NULL,
+    [Bezeichnung01] NVARCHAR(255) NULL, [Bezeichnung02] NVARCHAR(255) NULL, [Bezeichnung03] NVARCHAR(255) NULL, [Bezeichnung04] NVARCHAR(255) NULL,
+    [Feld01] FLOAT NULL, [Feld02] FLOAT NULL, [Feld03] FLOAT NULL, [Feld04] FLOAT NULL, [Feld05] FLOAT NULL)
+GO
+-- The GDPR deletion of 020 (AdrDSGVO): the customer @Nummer of group @Gruppe, or with @Nummer 0 every customer
+-- (group 1), that was created before @VonDatum and has had no till receipt, invoice or customer order since then.
+-- ADRDatenInfo_Kumuliert tells in @Result what the customer's documents are (or, for all customers, how many are
+-- due); ADR_DSGVO_DatenLoeschen deletes the due addresses that have no document at all, with their phone numbers,
+-- notes, user fields, interests, links, e-mail addresses and sub-address links; ADR_DSGVO_InAktivSetzen sets the
+-- due ones that keep older documents (which must stay) inactive. With @NurPruefen they only count, and list the
+-- addresses in Chef_desk_detail (ProgID 'DSGVO').
+CREATE PROCEDURE [dbo].[ADRDatenInfo_Kumuliert] @Nummer INT, @Gruppe INT, @VonDatum DATETIME, @Result VARCHAR(5000) = '' OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @G INT = CASE WHEN @Nummer = 0 THEN 1 ELSE @Gruppe END
+    CREATE TABLE #V (Art INT, Nummer INT, Datum DATETIME)
+    INSERT INTO #V (Art, Nummer, Datum) SELECT 1, AdrNummer, Datum FROM KassenBelege WHERE AdrGruppe = @G AND AdrNummer IS NOT NULL
+    INSERT INTO #V (Art, Nummer, Datum) SELECT 2, KundenNummer, ISNULL(RechungsDatum, Erfassungsdatum) FROM KleinteilKopf WHERE Gruppe = @G AND KundenNummer IS NOT NULL
+    IF @G = 1 INSERT INTO #V (Art, Nummer, Datum) SELECT 3, KundenNr, DatumOrder FROM Artikel_KundenReservierung WHERE KundenNr IS NOT NULL
+    IF @Nummer <> 0
+        SET @Result = 'Kassenbelege: ' + CAST((SELECT COUNT(*) FROM #V WHERE Art = 1 AND Nummer = @Nummer) AS VARCHAR(10))
+            + ', zuletzt: ' + ISNULL(CONVERT(VARCHAR(10), CAST((SELECT MAX(Datum) FROM #V WHERE Art = 1 AND Nummer = @Nummer) AS DATETIME), 104), '-') + CHAR(13) + CHAR(10)
+            + 'Faktura Vorgänge: ' + CAST((SELECT COUNT(*) FROM #V WHERE Art = 2 AND Nummer = @Nummer) AS VARCHAR(10))
+            + ', zuletzt: ' + ISNULL(CONVERT(VARCHAR(10), CAST((SELECT MAX(Datum) FROM #V WHERE Art = 2 AND Nummer = @Nummer) AS DATETIME), 104), '-') + CHAR(13) + CHAR(10)
+            + 'Kundenbestellungen: ' + CAST((SELECT COUNT(*) FROM #V WHERE Art = 3 AND Nummer = @Nummer) AS VARCHAR(10))
+            + ', zuletzt: ' + ISNULL(CONVERT(VARCHAR(10), CAST((SELECT MAX(Datum) FROM #V WHERE Art = 3 AND Nummer = @Nummer) AS DATETIME), 104), '-') + CHAR(13) + CHAR(10)
+            + 'Vorgänge seit dem ' + CONVERT(VARCHAR(10), @VonDatum, 104) + ': ' + CAST((SELECT COUNT(*) FROM #V WHERE Nummer = @Nummer AND Datum >= @VonDatum) AS VARCHAR(10))
+    ELSE
+        SET @Result = 'Kunden ohne Vorgang seit dem ' + CONVERT(VARCHAR(10), @VonDatum, 104) + ': '
+            + CAST((SELECT COUNT(*) FROM Adressen a WHERE a.Gruppe = 1 AND (a.Anlagedatum IS NULL OR a.Anlagedatum < @VonDatum)
+                AND NOT EXISTS (SELECT 1 FROM #V v WHERE v.Nummer = a.Nummer AND v.Datum >= @VonDatum)) AS VARCHAR(10)) + CHAR(13) + CHAR(10)
+            + 'davon ohne jeden Vorgang (werden gelöscht): '
+            + CAST((SELECT COUNT(*) FROM Adressen a WHERE a.Gruppe = 1 AND (a.Anlagedatum IS NULL OR a.Anlagedatum < @VonDatum)
+                AND NOT EXISTS (SELECT 1 FROM #V v WHERE v.Nummer = a.Nummer)) AS VARCHAR(10))
+    DROP TABLE #V
+END
+GO
+CREATE PROCEDURE [dbo].[ADR_DSGVO_DatenLoeschen] @Nummer INT, @Gruppe INT, @VonDatum DATETIME, @NurPruefen BIT = 1, @Result VARCHAR(5000) = '' OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @G INT = CASE WHEN @Nummer = 0 THEN 1 ELSE @Gruppe END
+    CREATE TABLE #V (Nummer INT)
+    INSERT INTO #V (Nummer) SELECT AdrNummer FROM KassenBelege WHERE AdrGruppe = @G AND AdrNummer IS NOT NULL
+    INSERT INTO #V (Nummer) SELECT KundenNummer FROM KleinteilKopf WHERE Gruppe = @G AND KundenNummer IS NOT NULL
+    IF @G = 1 INSERT INTO #V (Nummer) SELECT KundenNr FROM Artikel_KundenReservierung WHERE KundenNr IS NOT NULL
+    CREATE TABLE #K (Nummer INT, SuchName NVARCHAR(255), Name1 NVARCHAR(255), Ort NVARCHAR(255))
+    INSERT INTO #K (Nummer, SuchName, Name1, Ort)
+    SELECT a.Nummer, a.SuchName, a.Name1, a.Ort FROM Adressen a
+    WHERE a.Gruppe = @G AND (@Nummer = 0 OR a.Nummer = @Nummer) AND (a.Anlagedatum IS NULL OR a.Anlagedatum < @VonDatum)
+      AND NOT EXISTS (SELECT 1 FROM #V v WHERE v.Nummer = a.Nummer)
+    DECLARE @Anzahl INT = (SELECT COUNT(*) FROM #K)
+    IF @NurPruefen = 1
+    BEGIN
+        DELETE FROM Chef_desk_detail WHERE ProgID = 'DSGVO' AND AuswertungNr = 1
+        INSERT INTO Chef_desk_detail (ProgID, AuswertungNr, Bezeichnung01, Bezeichnung02, Bezeichnung03, Bezeichnung04, Feld01, Feld02)
+        SELECT 'DSGVO', 1, SuchName, Name1, Ort, 'Löschen', Nummer, @G FROM #K
+        SET @Result = 'Adressen ohne Vorgänge, zu löschen: ' + CAST(@Anzahl AS VARCHAR(10))
+    END
+    ELSE
+    BEGIN
+        DELETE FROM Telefon WHERE AdrGruppe = @G AND AdrNummer IN (SELECT Nummer FROM #K)
+        DELETE FROM AdressenLogbuch WHERE AdrGruppe = @G AND AdrNummer IN (SELECT Nummer FROM #K)
+        DELETE FROM AdressenUserdef WHERE AdrGruppe = @G AND AdrNummer IN (SELECT Nummer FROM #K)
+        DELETE FROM [AdressenInteressen Neu] WHERE AdrGruppe = @G AND AdrNr IN (SELECT Nummer FROM #K)
+        DELETE FROM AdressenHyperlinks WHERE AdrGruppe = @G AND AdrNummer IN (SELECT Nummer FROM #K)
+        DELETE FROM Adressen_Email WHERE AdrGruppe = @G AND AdrNummer IN (SELECT Nummer FROM #K)
+        DELETE FROM Adressen_UnterAdressen WHERE (HauptGruppe = @G AND HauptNummer IN (SELECT Nummer FROM #K)) OR (UnterGruppe = @G AND UnterNummer IN (SELECT Nummer FROM #K))
+        DELETE FROM Adressen WHERE Gruppe = @G AND Nummer IN (SELECT Nummer FROM #K)
+        SET @Result = 'Gelöschte Adressen: ' + CAST(@Anzahl AS VARCHAR(10))
+    END
+    DROP TABLE #K
+    DROP TABLE #V
+END
+GO
+CREATE PROCEDURE [dbo].[ADR_DSGVO_InAktivSetzen] @Nummer INT, @Gruppe INT, @VonDatum DATETIME, @NurPruefen BIT = 1, @Result VARCHAR(5000) = '' OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @G INT = CASE WHEN @Nummer = 0 THEN 1 ELSE @Gruppe END
+    CREATE TABLE #V (Nummer INT, Datum DATETIME)
+    INSERT INTO #V (Nummer, Datum) SELECT AdrNummer, Datum FROM KassenBelege WHERE AdrGruppe = @G AND AdrNummer IS NOT NULL
+    INSERT INTO #V (Nummer, Datum) SELECT KundenNummer, ISNULL(RechungsDatum, Erfassungsdatum) FROM KleinteilKopf WHERE Gruppe = @G AND KundenNummer IS NOT NULL
+    IF @G = 1 INSERT INTO #V (Nummer, Datum) SELECT KundenNr, DatumOrder FROM Artikel_KundenReservierung WHERE KundenNr IS NOT NULL
+    CREATE TABLE #K (Nummer INT, SuchName NVARCHAR(255), Name1 NVARCHAR(255), Ort NVARCHAR(255))
+    INSERT INTO #K (Nummer, SuchName, Name1, Ort)
+    SELECT a.Nummer, a.SuchName, a.Name1, a.Ort FROM Adressen a
+    WHERE a.Gruppe = @G AND (@Nummer = 0 OR a.Nummer = @Nummer) AND (a.Anlagedatum IS NULL OR a.Anlagedatum < @VonDatum)
+      AND ISNULL(a.Kunde_deaktiv, 0) = 0 AND EXISTS (SELECT 1 FROM #V v WHERE v.Nummer = a.Nummer)
+      AND NOT EXISTS (SELECT 1 FROM #V v WHERE v.Nummer = a.Nummer AND v.Datum >= @VonDatum)
+    DECLARE @Anzahl INT = (SELECT COUNT(*) FROM #K)
+    IF @NurPruefen = 1
+    BEGIN
+        DELETE FROM Chef_desk_detail WHERE ProgID = 'DSGVO' AND AuswertungNr = 2
+        INSERT INTO Chef_desk_detail (ProgID, AuswertungNr, Bezeichnung01, Bezeichnung02, Bezeichnung03, Bezeichnung04, Feld01, Feld02)
+        SELECT 'DSGVO', 2, SuchName, Name1, Ort, 'Inaktiv setzen', Nummer, @G FROM #K
+        SET @Result = 'Adressen mit älteren Vorgängen, inaktiv zu setzen: ' + CAST(@Anzahl AS VARCHAR(10))
+    END
+    ELSE
+    BEGIN
+        UPDATE Adressen SET Kunde_deaktiv = 1, DSGVO_Vom = GETDATE() WHERE Gruppe = @G AND Nummer IN (SELECT Nummer FROM #K)
+        SET @Result = 'Inaktiv gesetzte Adressen: ' + CAST(@Anzahl AS VARCHAR(10))
+    END
+    DROP TABLE #K
+    DROP TABLE #V
+END
+GO
+GO
+-- Artikel_NeuenArtikelErzeugen (modArtikel.ArtikelSpeichern in 105, a bibliographic title not yet in stock): a new,
+-- empty article (kind 1, created today, no stock) under the next free article number (NeueArtikelNummer), returned
+-- as the result; the caller then fills its fields.
+CREATE PROCEDURE [dbo].[Artikel_NeuenArtikelErzeugen]
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Nr NVARCHAR(10)
+    EXEC NeueArtikelNummer @Result = @Nr OUTPUT
+    INSERT INTO Artikel (Artikelnummer, ArtikelArt, Bestand, LastUpdate) VALUES (@Nr, 1, 0, GETDATE())
+    SELECT @Nr
+END
+GO
+GO
+-- Statistik_GetUmsatzLieferant_LetzterEK (Storeds.Get_Lieferanten_VKUmsatz, clsDaten_Lieferanten_VKUmsatz in 026): the
+-- sales from @AbDatum to @BisDatum per supplier of the articles' last purchase (the supplier of each article's latest
+-- delivered order line up to @BisDatum), of all suppliers or of @LieferantNummer (above 0): till lines, booked invoices
+-- and delivery notes, each when its flag is set (as Umsätze_Ermitteln_WarenGrp); EKDatum is the supplier's latest such
+-- delivery, TageSeitBestellung the days from it to @BisDatum, VerkaufsTage the days of the period and Umsatz_Tag the
+-- sales per day of it. @WhereStr is taken and not used.
+CREATE PROCEDURE [dbo].[Statistik_GetUmsatzLieferant_LetzterEK] @MitKasse BIT = 1, @MitRechnung BIT = 1, @MitLieferschein BIT = 0,
+    @AbDatum DATETIME, @BisDatum DATETIME, @WhereStr NVARCHAR(MAX) = '', @LieferantNummer INT = -1
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Tage INT = DATEDIFF(day, @AbDatum, @BisDatum) + 1
+    CREATE TABLE #Letzter (Artikelident INT, EKDatum DATETIME, LieferantNr INT)
+    INSERT INTO #Letzter (Artikelident, EKDatum, LieferantNr)
+    SELECT d.Artikelident, d.ErledigtDatum, MAX(k.LieferantNr)
+    FROM Artikel_LieferantBestellungen_Details d
+    JOIN Artikel_LieferantBestellungen k ON k.VorgangNr = d.VorgangNr
+    JOIN (SELECT Artikelident, MAX(ErledigtDatum) AS EKDatum FROM Artikel_LieferantBestellungen_Details
+          WHERE ErledigtDatum <= @BisDatum GROUP BY Artikelident) m ON m.Artikelident = d.Artikelident AND m.EKDatum = d.ErledigtDatum
+    GROUP BY d.Artikelident, d.ErledigtDatum
+    SELECT x.*, DATEDIFF(day, x.EKDatum, @BisDatum) AS TageSeitBestellung, @Tage AS VerkaufsTage, x.Umsatz / NULLIF(@Tage, 0) AS Umsatz_Tag
+    FROM (SELECT l.LieferantNr AS LieferantNummer, MAX(ISNULL(a.SuchName, a.Name1)) AS LieferantName, MAX(l.EKDatum) AS EKDatum,
+            SUM(CASE WHEN s.MWSt NOT IN ('1', '2') THEN s.Betrag ELSE 0 END) AS UmsatzNull, SUM(CASE WHEN s.MWSt = '2' THEN s.Betrag ELSE 0 END) AS UmsatzHalb,
+            SUM(CASE WHEN s.MWSt = '1' THEN s.Betrag ELSE 0 END) AS UmsatzVoll, SUM(s.Betrag) AS Umsatz, SUM(s.Stueck) AS VKMenge
+        FROM (SELECT v.ArtikelIdent, ISNULL(v.Menge, 0) AS Stueck, ISNULL(v.Gesamt, 0) AS Betrag, ISNULL(v.MWSt, '0') AS MWSt
+              FROM KassenVorgänge v JOIN KassenBelege b ON b.KassenNr = v.KassenNr AND b.BelegNr = v.BelegNr
+              WHERE @MitKasse = 1 AND v.VorgangsArt = 1 AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0 AND b.Datum >= @AbDatum AND b.Datum <= @BisDatum
+              UNION ALL
+              SELECT e.Artikelnummer, ISNULL(e.Stueck, 0), ISNULL(e.Stueck, 0) * ISNULL(e.VK1, 0), ISNULL(r.MWST, '0')
+              FROM Kleinteilelemente e JOIN KleinteilKopf k ON k.Nummer = e.KopfNummer LEFT JOIN Artikel r ON r.Artikelident = e.Artikelnummer
+              WHERE k.Nummer NOT IN (SELECT Nummer FROM KleinteilKopf_Storno)
+                AND ((@MitRechnung = 1 AND k.Inaktiv <> 0 AND k.Art IN (1, 3, 6) AND k.RechungsDatum >= @AbDatum AND k.RechungsDatum <= @BisDatum)
+                  OR (@MitLieferschein = 1 AND k.Art = 2 AND k.Erfassungsdatum >= @AbDatum AND k.Erfassungsdatum <= @BisDatum))) s
+        JOIN #Letzter l ON l.Artikelident = s.ArtikelIdent
+        LEFT JOIN Adressen a ON a.Gruppe = 3 AND a.Nummer = l.LieferantNr
+        WHERE @LieferantNummer <= 0 OR l.LieferantNr = @LieferantNummer
+        GROUP BY l.LieferantNr) x
+    ORDER BY x.LieferantNummer
+    DROP TABLE #Letzter
+END
+GO
+-- TagesUmsätzeErzeugen (Storeds.StatistikReorg in 026, the rebuild button of window 080): the turnover statistics
+-- (Statistik_TagesUmsätze) are worked out from the receipts and invoices on each read, so there is no stored
+-- turnover to rebuild.
+CREATE PROCEDURE [dbo].[TagesUmsätzeErzeugen] @VonDatum DATETIME = NULL
+AS
+BEGIN
+    SET NOCOUNT ON
+END
+GO
+GO
+-- Kasse_Statistik_Rechnung_Belletra (AbschlussDaten.Get_RechnungsUmsätze in 018, the financial report of 021): the
+-- booked invoices (KleinteilKopf Art 1/3/6, not cancelled) from @VonDatum to @BisDatum, their lines (Stueck * VK1)
+-- by the article's VAT code (1 full, 2 reduced, else none): the sales lines in RgVoll/RgHalb/RgOhne, the credited
+-- (negative) lines in GSVoll/GSHalb/GSOhne.
+CREATE PROCEDURE [dbo].[Kasse_Statistik_Rechnung_Belletra] @VonDatum DATETIME, @BisDatum DATETIME
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT ISNULL(SUM(CASE WHEN s.Betrag >= 0 AND s.MWSt = '1' THEN s.Betrag END), 0) AS RgVoll,
+        ISNULL(SUM(CASE WHEN s.Betrag >= 0 AND s.MWSt = '2' THEN s.Betrag END), 0) AS RgHalb,
+        ISNULL(SUM(CASE WHEN s.Betrag >= 0 AND s.MWSt NOT IN ('1', '2') THEN s.Betrag END), 0) AS RgOhne,
+        ISNULL(SUM(CASE WHEN s.Betrag < 0 AND s.MWSt = '1' THEN s.Betrag END), 0) AS GSVoll,
+        ISNULL(SUM(CASE WHEN s.Betrag < 0 AND s.MWSt = '2' THEN s.Betrag END), 0) AS GSHalb,
+        ISNULL(SUM(CASE WHEN s.Betrag < 0 AND s.MWSt NOT IN ('1', '2') THEN s.Betrag END), 0) AS GSOhne
+    FROM (SELECT ISNULL(e.Stueck, 0) * ISNULL(e.VK1, 0) AS Betrag, ISNULL(a.MWST, '0') AS MWSt
+          FROM Kleinteilelemente e JOIN KleinteilKopf k ON k.Nummer = e.KopfNummer LEFT JOIN Artikel a ON a.Artikelident = e.Artikelnummer
+          WHERE k.Inaktiv <> 0 AND k.Art IN (1, 3, 6) AND k.Nummer NOT IN (SELECT Nummer FROM KleinteilKopf_Storno)
+            AND k.RechungsDatum >= @VonDatum AND k.RechungsDatum <= @BisDatum) s
+END
+GO

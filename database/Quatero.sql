@@ -7364,3 +7364,2605 @@ BEGIN
         WHEN 8 THEN N'Auftrag' WHEN 9 THEN N'Kulanz' WHEN 11 THEN N'Storno' ELSE N'Ausserhalb des Bereichs' END
 END
 GO
+
+-- 102 BestellungAnlegen.LagerBestellung (Storeds.doZuBestellendeLagerMengenErmitteln): the stock
+-- heads (LagerKopf with their article, filtered by the caller's @IN_Wherestr) whose disposable
+-- stock has fallen below the minimum, with the quantity (Menge) that fills them up to the optimum
+-- (@AuffuellArt 1) or the maximum (2). Disposable (Lagerbestand): the stock plus what open order
+-- lines (goods not arrived, head not closed) bring, less, with @IN_Lager_VerplantVonBestandAbziehen,
+-- what order lines plan to take from stock and have not booked yet (LagerMenge, LagerGebucht 0);
+-- with @IN_Lager_VerplantMitReferenzArtikel also that of the articles sharing the reference number.
+-- AuffuellArt 3 reads Artikel_UGS_Details, whose columns no file names: it gives no rows here.
+CREATE PROCEDURE [dbo].[Bestellung_NachLagerMengen] @AuffuellArt int, @IN_Lager_VerplantVonBestandAbziehen bit,
+    @IN_Lager_VerplantMitReferenzArtikel bit, @IN_Wherestr nvarchar(max)
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF @AuffuellArt NOT IN (1, 2) RETURN
+    DECLARE @sql nvarchar(max) = N'SELECT v.*, CASE WHEN @Art = 2 THEN v.[Max Bestand] ELSE v.[Opt Bestand] END - v.Lagerbestand AS Menge FROM ('
+        + N'SELECT LagerKopf.Lagernummer, LagerKopf.ArtikelIdent, LagerKopf.HKZ, LagerKopf.BestellNr, LagerKopf.Mwst, ISNULL(LagerKopf.[Min Bestand], 0) AS [Min Bestand],'
+        + N' ISNULL(LagerKopf.[Max Bestand], 0) AS [Max Bestand], ISNULL(LagerKopf.[Opt Bestand], 0) AS [Opt Bestand], ISNULL(LagerKopf.Lagerbestand, 0) AS KopfBestand,'
+        + N' ISNULL(LagerKopf.Lagerbestand, 0)'
+        + N' + (SELECT ISNULL(SUM(e.Stueck), 0) FROM BestellElemente e INNER JOIN BestellKopf k ON k.Nummer = e.KopfNummer'
+        + N'     WHERE e.HKZ = LagerKopf.HKZ AND e.BestellNummer = LagerKopf.BestellNr AND e.Ware_Gekommen = 0 AND k.Abgeschlossen = 0)'
+        + N' - CASE WHEN @Abziehen = 1 THEN (SELECT ISNULL(SUM(e.LagerMenge), 0) FROM BestellElemente e WHERE e.LagerGebucht = 0'
+        + N'     AND ((e.HKZ = LagerKopf.HKZ AND e.BestellNummer = LagerKopf.BestellNr) OR (@Referenz = 1 AND ISNULL(Artikel.RevNummer, N'''') <> N'''''
+        + N'     AND EXISTS (SELECT 1 FROM Artikel r WHERE r.HKZ = e.HKZ AND r.BestellNr = e.BestellNummer AND r.RevNummer = Artikel.RevNummer)))) ELSE 0 END AS Lagerbestand,'
+        + N' Artikel.ArtikelNummer, Artikel.Text1, Artikel.Text2, Artikel.Text3, Artikel.MatchCode, Artikel.AlternativeArtikelNr, Artikel.RevNummer AS A_RevNummer,'
+        + N' Artikel.PreisPer AS A_PreisPer, Artikel.Nummer AS A_Nummer, Artikel.MengenEinheit AS A_MengenEInheit, Artikel.Bestellen_BeiHkz AS A_Bestellen_BeiHkz,'
+        + N' Artikel.HauptWarenGruppe, Artikel.HauptWarenGruppe AS A_HauptWarenGruppe'
+        + N' FROM LagerKopf LEFT JOIN Artikel ON Artikel.HKZ = LagerKopf.HKZ AND Artikel.BestellNr = LagerKopf.BestellNr'
+        + N' WHERE ISNULL(LagerKopf.[Gelöscht], 0) = 0 AND (' + ISNULL(NULLIF(@IN_Wherestr, N''), N'1=1') + N')) v'
+        + N' WHERE v.Lagerbestand < v.[Min Bestand] AND CASE WHEN @Art = 2 THEN v.[Max Bestand] ELSE v.[Opt Bestand] END - v.Lagerbestand > 0'
+        + N' ORDER BY v.HKZ, v.BestellNr, v.Lagernummer'
+    EXEC sp_executesql @sql, N'@Art int, @Abziehen bit, @Referenz bit', @Art = @AuffuellArt,
+        @Abziehen = @IN_Lager_VerplantVonBestandAbziehen, @Referenz = @IN_Lager_VerplantMitReferenzArtikel
+END
+GO
+
+-- 047 DebiVerwCheckRechnummern: whether an invoice is a credit note (its amount booked on the
+-- account Gutschrift, as DebitorBase books it); the payment date and cost centre as 073 reads them.
+ALTER VIEW DebiVerwView AS
+SELECT r.RechNr, r.KdNr, r.VorgNr, r.RechDatum, r.RechnungVon, r.FiBuGebucht, r.Mahnen, r.Kostenstelle,
+       ISNULL((SELECT SUM(b.Betrag) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.OPBerechnung = 1), 0) * -1 AS OPBetrag,
+       (SELECT MAX(b.Datum) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Zahlungseingang') AS ZahlDatum,
+       CAST(CASE WHEN EXISTS (SELECT 1 FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Gutschrift') THEN 1 ELSE 0 END AS bit) AS IstGutschrift
+FROM DebiVerw_Rechnungen r
+GO
+-- Debitoren_GetFehlendeRechnungsnummern (DebiVerwCheckRechnummern): of the invoice numbers like
+-- @RechNrFormat (a prefix and '%') with @RechNrAnzahlZeichen characters (-1: any), invoices
+-- (@Gutschriften 0) or credit notes (1) or both (@GutschriftenEgal 1), the numbers missing between
+-- two that exist: up to @MaxAnzahlAuffüllen after each one, counting on the digits after the prefix
+-- with their width. With @NurFehlende 0 the existing numbers are listed too (Fehlt 0).
+CREATE PROCEDURE [dbo].[Debitoren_GetFehlendeRechnungsnummern] @Gutschriften int, @GutschriftenEgal int, @RechNrFormat nvarchar(50),
+    @RechNrAnzahlZeichen int, @MaxAnzahlAuffüllen int, @NurFehlende bit
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Praefix nvarchar(50) = REPLACE(@RechNrFormat, N'%', N'')
+    DECLARE @P int = LEN(@Praefix)
+    CREATE TABLE #RechNr (RechNr nvarchar(50), Zahl bigint, Stellen int)
+    INSERT INTO #RechNr (RechNr, Zahl, Stellen)
+    SELECT RechNr, CAST(SUBSTRING(RechNr, @P + 1, 50) AS bigint), LEN(RechNr) - @P FROM DebiVerwView
+    WHERE (@GutschriftenEgal = 1 OR IstGutschrift = @Gutschriften) AND RechNr LIKE @RechNrFormat
+        AND (LEN(RechNr) = @RechNrAnzahlZeichen OR @RechNrAnzahlZeichen = -1)
+        AND LEN(RechNr) > @P AND ISNUMERIC(SUBSTRING(RechNr, @P + 1, 50)) = 1
+    CREATE TABLE #Schritt (N int)
+    DECLARE @i int = 1
+    WHILE @i <= @MaxAnzahlAuffüllen
+    BEGIN
+        INSERT INTO #Schritt (N) VALUES (@i)
+        SET @i = @i + 1
+    END
+    SELECT l.RechNr, l.Fehlt FROM (
+        SELECT @Praefix + RIGHT(REPLICATE(N'0', n.Stellen) + CAST(n.Zahl + s.N AS nvarchar(20)), n.Stellen) AS RechNr, n.Zahl + s.N AS Zahl, CAST(1 AS bit) AS Fehlt
+        FROM #RechNr n INNER JOIN #Schritt s ON 1 = 1
+        WHERE n.Zahl + s.N < (SELECT MIN(x.Zahl) FROM #RechNr x WHERE x.Zahl > n.Zahl)
+        UNION ALL
+        SELECT RechNr, Zahl, CAST(0 AS bit) FROM #RechNr WHERE @NurFehlende = 0) l
+    ORDER BY l.Zahl, l.RechNr
+    DROP TABLE #RechNr
+    DROP TABLE #Schritt
+END
+GO
+
+-- 101 tpDruckenBestaetigung: the appointments whose confirmation is printed, one list per computer
+-- with Auswahl ticked (the window saves the ticks; tpDruckenProvider.Drucken_Terminbestätigung prints
+-- the ticked ones with their customer and Regie order).
+IF OBJECT_ID(N'dbo.pm_BestaetigungDrucken') IS NULL
+CREATE TABLE [dbo].[pm_BestaetigungDrucken] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] NVARCHAR(100) NOT NULL,
+    [Auswahl] BIT NOT NULL DEFAULT 1, [ProjektId] INT NOT NULL, [LfdNr] INT NOT NULL, [Anfang] DATETIME NULL, [Ende] DATETIME NULL,
+    [Monteur] NVARCHAR(255) NULL, [Beschreibung] NVARCHAR(MAX) NULL, [ProjektNr] NVARCHAR(50) NULL, [RegieVorgNr] NVARCHAR(50) NULL,
+    [KdNr] INT NULL, [KdAnrede] NVARCHAR(255) NULL, [KdSuchName] NVARCHAR(255) NULL, [KdName1] NVARCHAR(255) NULL, [KdName2] NVARCHAR(255) NULL,
+    [KdStraße] NVARCHAR(255) NULL, [KdPLZ] NVARCHAR(20) NULL, [KdOrt] NVARCHAR(255) NULL, [KdTel] NVARCHAR(80) NULL, [KdFax] NVARCHAR(80) NULL,
+    [KdHandy] NVARCHAR(80) NULL, [KdBriefanrede] NVARCHAR(255) NULL, [KdZuHänden] NVARCHAR(255) NULL, [KdeMail] NVARCHAR(255) NULL,
+    [Sachbearbeiter] NVARCHAR(255) NULL, [RegieAbANummer] NVARCHAR(20) NULL, [RegieWatNummer] NVARCHAR(20) NULL)
+GO
+-- TP_GetBestaetigungDruckDaten: the appointment @LfdNr of type @ProjektId, or (@LfdNr -1) those of
+-- type @ProjektId (-1: all) from @Von to @Bis; only those with a customer unless @Alle; the first
+-- resource booked is the mechanic.
+CREATE PROCEDURE [dbo].[TP_GetBestaetigungDruckDaten] @Von datetime, @Bis datetime, @ProjektId int, @LfdNr int, @Alle bit, @RechnerId nvarchar(100)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM pm_BestaetigungDrucken WHERE RechnerId = @RechnerId
+    INSERT INTO pm_BestaetigungDrucken (RechnerId, Auswahl, ProjektId, LfdNr, Anfang, Ende, Monteur, Beschreibung, ProjektNr, RegieVorgNr, KdNr, KdAnrede,
+        KdSuchName, KdName1, KdName2, KdStraße, KdPLZ, KdOrt, KdTel, KdFax, KdHandy, KdBriefanrede, KdZuHänden, KdeMail, Sachbearbeiter)
+    SELECT @RechnerId, 1, t.ProjektID, t.LfdNr, t.Anfang, t.Ende,
+        (SELECT MIN(o.Bezeichnung) FROM pm_RessourcenBelegung b INNER JOIN pm_Objekte o ON o.RessourceID = b.RessourceID
+            WHERE b.ProjektID = t.ProjektID AND b.TeilaufgabeNr = t.LfdNr),
+        CAST(t.Beschreibung AS nvarchar(max)), t.ProjektNr,
+        (SELECT MIN(CAST(r.VorgangNr_Regie AS nvarchar(50))) FROM pm_Termin_Regie_Verknüpfung r WHERE r.ProjektID = t.ProjektID AND r.LfdNr = t.LfdNr),
+        a.Nummer, a.Anrede, a.SuchName, a.Name1, a.Name2, a.[Straße], a.PLZ, a.Ort, a.Telefon, a.Fax, a.Handy, a.Briefanrede, a.[zuHänden], a.eMail, t.Sachbearbeiter
+    FROM pm_ProjektTeilaufgaben t
+        LEFT JOIN pm_TeilaufgabenKundenVerknüpfung k ON k.VorgangNr = t.ProjektID AND k.ProjektLfdNr = t.LfdNr
+        LEFT JOIN Adressen a ON a.Gruppe = 1 AND a.Nummer = k.KundenNr
+    WHERE (@ProjektId = -1 OR t.ProjektID = @ProjektId) AND ((@LfdNr = -1 AND t.Anfang <= @Bis AND t.Ende >= @Von) OR t.LfdNr = @LfdNr)
+        AND (@Alle = 1 OR a.Nummer IS NOT NULL)
+    SELECT ID, Auswahl, Anfang AS Beginn, Ende, Monteur, KdName1, KdOrt, Beschreibung, ProjektNr, ProjektId, LfdNr, RechnerId
+    FROM pm_BestaetigungDrucken WHERE RechnerId = @RechnerId ORDER BY KdName1, Anfang
+END
+GO
+
+-- 071 AdrStapelDSGVOPruefenDetail: per customer from @KdNrVon to @KdNrBis, the records inside (In)
+-- and outside (Out: older or undated) the ten-year period: small orders (Regie), orders of goods,
+-- projects (customer role 21), invoices (Deb), incoming invoices (Kred), parked orders (Aa) and
+-- appointments; whether an installation hangs below it (vorhKd). Löschen and Bereinigen are the
+-- window's ticks. The tills, cost control and price comparisons have no tables in this schema: 0.
+CREATE PROCEDURE [dbo].[DSGVO_Adressen_Uebersicht] @KdNrVon int, @KdNrBis int
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Frist datetime = DATEADD(year, -10, GETDATE())
+    CREATE TABLE #DSGVO (Löschen bit NOT NULL, Bereinigen bit NOT NULL, Nummer int, Gruppe int, Name1 nvarchar(255), Name2 nvarchar(255),
+        Strasse nvarchar(255), Ort nvarchar(255), vorhKd bit NOT NULL)
+    INSERT INTO #DSGVO (Löschen, Bereinigen, Nummer, Gruppe, Name1, Name2, Strasse, Ort, vorhKd)
+    SELECT 0, 0, a.Nummer, a.Gruppe, a.Name1, a.Name2, a.[Straße], a.Ort,
+        CASE WHEN EXISTS (SELECT 1 FROM KD_Baum ab INNER JOIN KD_Baum an ON an.ParentID = ab.BaumID AND an.Typ = 2 WHERE ab.Typ = 1 AND ab.ObjektID = a.Nummer) THEN 1 ELSE 0 END
+    FROM Adressen a WHERE a.Gruppe = 1 AND a.Nummer BETWEEN @KdNrVon AND @KdNrBis
+    SELECT d.Löschen, d.Bereinigen, d.Nummer, d.Gruppe, d.Name1, d.Name2, d.Strasse, d.Ort,
+        (SELECT COUNT(*) FROM KleinteilKopf k WHERE k.KundenNummer = d.Nummer AND k.ErfassungsDatum >= @Frist) AS anzRegieIn,
+        (SELECT COUNT(*) FROM KleinteilKopf k WHERE k.KundenNummer = d.Nummer AND ISNULL(k.ErfassungsDatum, '19000101') < @Frist) AS anzRegieOut,
+        0 AS anzKasseIn, 0 AS anzKasseOut,
+        (SELECT COUNT(*) FROM BestellKopf b WHERE b.KundenNummer = d.Nummer AND b.ErfassungsDatum >= @Frist) AS anzBestellungenIn,
+        (SELECT COUNT(*) FROM BestellKopf b WHERE b.KundenNummer = d.Nummer AND ISNULL(b.ErfassungsDatum, '19000101') < @Frist) AS anzBestellungenOut,
+        (SELECT COUNT(*) FROM Auftrag p INNER JOIN Auftrag_Adr pa ON pa.AuftragNr = p.AuftragNr AND pa.Gruppe = 21 WHERE pa.AdrNummer = d.Nummer AND p.Datum >= @Frist) AS anzProjektIn,
+        (SELECT COUNT(*) FROM Auftrag p INNER JOIN Auftrag_Adr pa ON pa.AuftragNr = p.AuftragNr AND pa.Gruppe = 21 WHERE pa.AdrNummer = d.Nummer AND ISNULL(p.Datum, '19000101') < @Frist) AS anzProjektOut,
+        (SELECT COUNT(*) FROM DebiVerw_Rechnungen r WHERE r.KdNr = d.Nummer AND r.RechDatum >= @Frist) AS anzDebIn,
+        (SELECT COUNT(*) FROM DebiVerw_Rechnungen r WHERE r.KdNr = d.Nummer AND ISNULL(r.RechDatum, '19000101') < @Frist) AS anzDebOut,
+        (SELECT COUNT(*) FROM KrediVerw_Rechnungen r WHERE r.LiefNr = d.Nummer AND r.RechDatum >= @Frist) AS anzKredIn,
+        (SELECT COUNT(*) FROM KrediVerw_Rechnungen r WHERE r.LiefNr = d.Nummer AND r.RechDatum < @Frist) AS anzKredOut,
+        0 AS anzKost,
+        (SELECT COUNT(*) FROM KT_AuftragsAnnahme_Park p WHERE p.KundenNummer = d.Nummer AND p.Anlage >= @Frist) AS anzAaIn,
+        (SELECT COUNT(*) FROM KT_AuftragsAnnahme_Park p WHERE p.KundenNummer = d.Nummer AND ISNULL(p.Anlage, '19000101') < @Frist) AS anzAaOut,
+        (SELECT COUNT(*) FROM pm_TeilaufgabenKundenVerknüpfung v INNER JOIN pm_ProjektTeilaufgaben t ON t.ProjektID = v.VorgangNr AND t.LfdNr = v.ProjektLfdNr
+            WHERE v.KundenNr = d.Nummer AND t.Anfang >= @Frist) AS anzTermIn,
+        (SELECT COUNT(*) FROM pm_TeilaufgabenKundenVerknüpfung v INNER JOIN pm_ProjektTeilaufgaben t ON t.ProjektID = v.VorgangNr AND t.LfdNr = v.ProjektLfdNr
+            WHERE v.KundenNr = d.Nummer AND ISNULL(t.Anfang, '19000101') < @Frist) AS anzTermOut,
+        0 AS anzPreis, d.vorhKd
+    FROM #DSGVO d ORDER BY d.Nummer
+    DROP TABLE #DSGVO
+END
+GO
+
+-- 103 AdrDSGVO: the addresses a data-protection run concerns: the address @Nummer of @Gruppe, or
+-- (@Nummer 0, batch) every customer without business since @VonDatum. Business (Umsatz): a sales
+-- statistic, small order, invoice or project (customer role 21) dated since then.
+-- DSGVO_DatenInfo_Kumuliert: their records, before and since @VonDatum, as text in @Result.
+CREATE PROCEDURE [dbo].[DSGVO_DatenInfo_Kumuliert] @Nummer int, @Gruppe int, @VonDatum datetime, @Result varchar(5000) OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    CREATE TABLE #DSGVOAdr (Nummer int, Gruppe int, Umsatz bit)
+    INSERT INTO #DSGVOAdr (Nummer, Gruppe, Umsatz)
+    SELECT a.Nummer, a.Gruppe, CASE WHEN EXISTS (SELECT 1 FROM Adressenstatistik s WHERE s.AdrGruppe = a.Gruppe AND s.AdrNummer = a.Nummer AND s.Datum >= @VonDatum)
+            OR EXISTS (SELECT 1 FROM KleinteilKopf k WHERE k.KundenNummer = a.Nummer AND k.ErfassungsDatum >= @VonDatum)
+            OR EXISTS (SELECT 1 FROM DebiVerw_Rechnungen r WHERE r.KdNr = a.Nummer AND r.RechDatum >= @VonDatum)
+            OR EXISTS (SELECT 1 FROM Auftrag p INNER JOIN Auftrag_Adr pa ON pa.AuftragNr = p.AuftragNr AND pa.Gruppe = 21 WHERE pa.AdrNummer = a.Nummer AND p.Datum >= @VonDatum)
+            THEN 1 ELSE 0 END
+    FROM Adressen a WHERE (@Nummer <> 0 AND a.Nummer = @Nummer AND a.Gruppe = @Gruppe) OR (@Nummer = 0 AND a.Gruppe = 1)
+    IF @Nummer = 0 DELETE FROM #DSGVOAdr WHERE Umsatz = 1
+    DECLARE @nl varchar(2) = CHAR(13) + CHAR(10)
+    SET @Result = 'Adressen: ' + CAST((SELECT COUNT(*) FROM #DSGVOAdr) AS varchar(20))
+        + ', davon mit Umsatz seit ' + CONVERT(varchar(10), @VonDatum, 104) + ': ' + CAST((SELECT COUNT(*) FROM #DSGVOAdr WHERE Umsatz = 1) AS varchar(20)) + @nl
+        + 'Faktura Vorgänge: ' + CAST((SELECT COUNT(*) FROM KleinteilKopf k INNER JOIN #DSGVOAdr d ON d.Nummer = k.KundenNummer) AS varchar(20))
+        + ', seit ' + CONVERT(varchar(10), @VonDatum, 104) + ': ' + CAST((SELECT COUNT(*) FROM KleinteilKopf k INNER JOIN #DSGVOAdr d ON d.Nummer = k.KundenNummer WHERE k.ErfassungsDatum >= @VonDatum) AS varchar(20)) + @nl
+        + 'Rechnungen: ' + CAST((SELECT COUNT(*) FROM DebiVerw_Rechnungen r INNER JOIN #DSGVOAdr d ON d.Nummer = r.KdNr) AS varchar(20))
+        + ', seit ' + CONVERT(varchar(10), @VonDatum, 104) + ': ' + CAST((SELECT COUNT(*) FROM DebiVerw_Rechnungen r INNER JOIN #DSGVOAdr d ON d.Nummer = r.KdNr WHERE r.RechDatum >= @VonDatum) AS varchar(20)) + @nl
+        + 'Projekte: ' + CAST((SELECT COUNT(*) FROM Auftrag_Adr pa INNER JOIN #DSGVOAdr d ON d.Nummer = pa.AdrNummer WHERE pa.Gruppe = 21) AS varchar(20)) + @nl
+        + 'Termine: ' + CAST((SELECT COUNT(*) FROM pm_TeilaufgabenKundenVerknüpfung v INNER JOIN #DSGVOAdr d ON d.Nummer = v.KundenNr) AS varchar(20))
+    DROP TABLE #DSGVOAdr
+END
+GO
+-- DSGVO_DatenLoeschen: deletes those without business since @VonDatum with their contacts, small
+-- orders, invoices, sales statistics and appointment links (AdrDSGVO deletes their projects after);
+-- a single address with business since then is set inactive instead (subgroup DSGVO, DSGVO_Vom).
+-- With @NurPruefen only @Result tells what a run would do.
+CREATE PROCEDURE [dbo].[DSGVO_DatenLoeschen] @Nummer int, @Gruppe int, @VonDatum datetime, @NurPruefen bit, @Result varchar(5000) OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    CREATE TABLE #DSGVOWeg (Nummer int, Gruppe int, Umsatz bit)
+    INSERT INTO #DSGVOWeg (Nummer, Gruppe, Umsatz)
+    SELECT a.Nummer, a.Gruppe, CASE WHEN EXISTS (SELECT 1 FROM Adressenstatistik s WHERE s.AdrGruppe = a.Gruppe AND s.AdrNummer = a.Nummer AND s.Datum >= @VonDatum)
+            OR EXISTS (SELECT 1 FROM KleinteilKopf k WHERE k.KundenNummer = a.Nummer AND k.ErfassungsDatum >= @VonDatum)
+            OR EXISTS (SELECT 1 FROM DebiVerw_Rechnungen r WHERE r.KdNr = a.Nummer AND r.RechDatum >= @VonDatum)
+            OR EXISTS (SELECT 1 FROM Auftrag p INNER JOIN Auftrag_Adr pa ON pa.AuftragNr = p.AuftragNr AND pa.Gruppe = 21 WHERE pa.AdrNummer = a.Nummer AND p.Datum >= @VonDatum)
+            THEN 1 ELSE 0 END
+    FROM Adressen a WHERE (@Nummer <> 0 AND a.Nummer = @Nummer AND a.Gruppe = @Gruppe) OR (@Nummer = 0 AND a.Gruppe = 1)
+    IF @Nummer = 0 DELETE FROM #DSGVOWeg WHERE Umsatz = 1
+    DECLARE @Weg int = (SELECT COUNT(*) FROM #DSGVOWeg WHERE Umsatz = 0)
+    DECLARE @Inaktiv int = (SELECT COUNT(*) FROM #DSGVOWeg WHERE Umsatz = 1)
+    IF @NurPruefen = 1
+    BEGIN
+        SET @Result = 'Prüfung: ' + CAST(@Weg AS varchar(20)) + ' Adresse(n) würden gelöscht, ' + CAST(@Inaktiv AS varchar(20))
+            + ' wegen Umsatz seit ' + CONVERT(varchar(10), @VonDatum, 104) + ' inaktiv gesetzt.'
+        DROP TABLE #DSGVOWeg
+        RETURN
+    END
+    DELETE FROM #DSGVOWeg WHERE Umsatz = 1 AND NOT EXISTS (SELECT 1 FROM AdrGruppe g WHERE g.Gruppe = 'DSGVO')
+    SET @Inaktiv = (SELECT COUNT(*) FROM #DSGVOWeg WHERE Umsatz = 1)
+    UPDATE Adressen SET UnterGruppe = (SELECT MIN(g.Nummer) FROM AdrGruppe g WHERE g.Gruppe = 'DSGVO'), DSGVO_Vom = GETDATE()
+    WHERE EXISTS (SELECT 1 FROM #DSGVOWeg w WHERE w.Umsatz = 1 AND w.Nummer = Adressen.Nummer AND w.Gruppe = Adressen.Gruppe)
+    DELETE FROM #DSGVOWeg WHERE Umsatz = 1
+    DELETE FROM Telefon WHERE EXISTS (SELECT 1 FROM #DSGVOWeg w WHERE w.Nummer = Telefon.AdrNummer AND w.Gruppe = Telefon.AdrGruppe)
+    DELETE FROM KleinteilElemente WHERE EXISTS (SELECT 1 FROM KleinteilKopf k INNER JOIN #DSGVOWeg w ON w.Nummer = k.KundenNummer WHERE k.Nummer = KleinteilElemente.KopfNummer)
+    DELETE FROM KleinteilKopf WHERE EXISTS (SELECT 1 FROM #DSGVOWeg w WHERE w.Nummer = KleinteilKopf.KundenNummer)
+    DELETE FROM DebiVerw_Buchungen WHERE EXISTS (SELECT 1 FROM DebiVerw_Rechnungen r INNER JOIN #DSGVOWeg w ON w.Nummer = r.KdNr WHERE r.RechNr = DebiVerw_Buchungen.RechNr)
+    DELETE FROM DebiVerw_Rechnungen WHERE EXISTS (SELECT 1 FROM #DSGVOWeg w WHERE w.Nummer = DebiVerw_Rechnungen.KdNr)
+    DELETE FROM Adressenstatistik WHERE EXISTS (SELECT 1 FROM #DSGVOWeg w WHERE w.Nummer = Adressenstatistik.AdrNummer AND w.Gruppe = Adressenstatistik.AdrGruppe)
+    DELETE FROM pm_TeilaufgabenKundenVerknüpfung WHERE EXISTS (SELECT 1 FROM #DSGVOWeg w WHERE w.Nummer = pm_TeilaufgabenKundenVerknüpfung.KundenNr)
+    DELETE FROM Adressen WHERE EXISTS (SELECT 1 FROM #DSGVOWeg w WHERE w.Nummer = Adressen.Nummer AND w.Gruppe = Adressen.Gruppe)
+    SET @Result = CAST(@Weg AS varchar(20)) + ' Adresse(n) gelöscht, ' + CAST(@Inaktiv AS varchar(20)) + ' inaktiv gesetzt.'
+    DROP TABLE #DSGVOWeg
+END
+GO
+
+-- 022's project orders: deleting an order with all its data, deleting a delivery note, the
+-- positions' running counters, renumbering a document's positions, an offer's positions taken
+-- into the order, copying a measurement sheet (Aufmaß) and the stock check of an order.
+-- The price comparisons' heads, which an order's deletion asks about (PreisSpiegelExist).
+IF OBJECT_ID(N'dbo.PreisSpiegelKopf') IS NULL
+CREATE TABLE [dbo].[PreisSpiegelKopf] (
+    [Nummer] NVARCHAR(20) NOT NULL PRIMARY KEY, [PosAusProjekt] VARCHAR(10) NULL, [Gruppe] INT NULL, [KundenNummer] INT NULL)
+GO
+-- The stock check's work rows (evrovanProjektauftragLager.LagermengenPrüfen) are written without
+-- the two flags, which default to 0 (not negative, not booked yet).
+DROP TABLE IF EXISTS [dbo].[TMPAuftrag_LagerMengePruefen]
+GO
+CREATE TABLE [dbo].[TMPAuftrag_LagerMengePruefen] (
+    [ProgID] VARCHAR(20) NOT NULL, [AuftragNr] VARCHAR(20) NOT NULL, [AuftragStatus] INT NOT NULL, [SonstKey] VARCHAR(20) NOT NULL,
+    [HKZ] VARCHAR(5) NOT NULL, [BestellNr] VARCHAR(20) NOT NULL, [LfdZaehler] INT NOT NULL, [UPos_LfdNr] INT NOT NULL,
+    [LfdNummer] VARCHAR(12) NOT NULL, [Menge] FLOAT NULL, [PaketMenge] FLOAT NULL, [HauptPosMenge] FLOAT NULL,
+    [Text1] VARCHAR(40) NULL, [Text2] VARCHAR(40) NULL, [Lager] INT NULL, [DiffBestand] FLOAT NULL, [DiffMinBestand] FLOAT NULL,
+    [LagerBestandVorBuchung] FLOAT NULL, [LagerBestandNachBuchung] FLOAT NULL, [LagerMinBestand] FLOAT NULL,
+    [EK] FLOAT NULL, [ListenVK] FLOAT NULL, [ZuschlagVK] FLOAT NULL, [VKMulti] FLOAT NULL,
+    [BestandWarNegativ] BIT NOT NULL DEFAULT (0), [LagerBuchen] BIT NOT NULL DEFAULT (0), [MengeZugang] FLOAT NULL,
+    [LagerZugangBuchungID] INT NULL, [LagerAbgangBuchungID] INT NULL,
+    CONSTRAINT [PK_TMPAuftrag_LagerMengePruefen] PRIMARY KEY ([ProgID], [AuftragNr], [AuftragStatus], [SonstKey], [HKZ], [BestellNr], [LfdZaehler], [UPos_LfdNr]))
+GO
+-- AB_DEL_AuftragKomplett (evrovanProjektauftrag.AB_Auftrag_Delete_Komplett, 103's AdrDSGVO): the
+-- order and everything stored under its number: documents, positions and their sub-rows, texts,
+-- measurements, print and GAEB data. The project row (Projekte) is the caller's to delete.
+CREATE PROCEDURE [dbo].[AB_DEL_AuftragKomplett] @AuftragNr varchar(10)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM Auftrag_Positionen WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Positionen_Angebot WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Positionen_Angebot_NT WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Positionen_Lieferscheine WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Positionen_Rechnungen WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Positionen_Gutschriften WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Positionen_CU WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Positionen_HL WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Positionen_UPos_CU WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Positionen_UPos_HL WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Positionen_ZU WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Positionen_DateiLinks WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Positionen_SonstDaten WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Pos_UnterPos_1 WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Pos_UnterPos_2 WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Pos_Bemerkung_1 WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Pos_Bemerkung_2 WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Pos_RALDERELPos WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Pos_RALDERELPos_Angebot WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Pos_RALDERELPos_Lieferscheine WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Pos_RALDERELPos_Rechnungen WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Pos_RALDERELPos_Gutschriften WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Pos_RALDERELPos_UPos_1 WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Pos_RALDERELPos_UPos_2 WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Pos_AufmassApp_Link WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Aufmass_Mengen_Details WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Aufmaß_Mengen WHERE Aufmaß_Mengen_AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Aufmaß_Dateilinks WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Aufmaß WHERE Aufmass_AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Angebote WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Lieferschein WHERE Lieferschein_AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Rechnungen WHERE Rechnung_AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Gutschriften WHERE Gutschrift_AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Lagerbuchung WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Adr WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Bemerkung WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Texte WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Druckdatum WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_MWSTSaetze WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_SonstDaten WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Statuswechsel WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Kalkulations_Ergebnisse WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_ZuschlagGruppen WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_RundungsTabelle WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Leiharbeiter WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_Heatinglabel WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_STLBBau_Details WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_STLBBau WHERE AuftragNr = @AuftragNr
+    DELETE FROM Auftrag_GAEB_Daten WHERE AuftragNr = @AuftragNr
+    DELETE FROM [Auftrag_Gaeb-Ausführung26er] WHERE Aus26_AuftragNr = @AuftragNr
+    DELETE FROM [Auftrag_Gaeb-Ausführung41er] WHERE Aus41_AuftragNr = @AuftragNr
+    DELETE FROM [Auftrag_Gaeb-Ausführung42er] WHERE Aus42_AuftragNr = @AuftragNr
+    DELETE FROM Auftrag WHERE AuftragNr = @AuftragNr
+END
+GO
+-- AB_DEL_Auftrag_Lieferschein (evrovanProjektauftragLieferscheine.DeleteLieferschein): one delivery
+-- note (status 50) of the order with its positions, sub-rows, address, print date, VAT and data.
+CREATE PROCEDURE [dbo].[AB_DEL_Auftrag_Lieferschein] @AuftragNr varchar(10), @LieferscheinNr varchar(10)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM Auftrag_Positionen_Lieferscheine WHERE AuftragNr = @AuftragNr AND LieferscheinNummer = @LieferscheinNr
+    DELETE FROM Auftrag_Pos_RALDERELPos_Lieferscheine WHERE AuftragNr = @AuftragNr AND LieferscheinNummer = @LieferscheinNr
+    DELETE FROM Auftrag_Pos_UnterPos_2 WHERE AuftragNr = @AuftragNr AND Status = 50 AND SonstKey = @LieferscheinNr
+    DELETE FROM Auftrag_Pos_Bemerkung_2 WHERE AuftragNr = @AuftragNr AND Status = 50 AND SonstKey = @LieferscheinNr
+    DELETE FROM Auftrag_Pos_RALDERELPos_UPos_2 WHERE AuftragNr = @AuftragNr AND Status = 50 AND SonstKey = @LieferscheinNr
+    DELETE FROM Auftrag_Positionen_SonstDaten WHERE AuftragNr = @AuftragNr AND AuftragStatus = 50 AND SonstKey = @LieferscheinNr
+    DELETE FROM Auftrag_Adr WHERE AuftragNr = @AuftragNr AND AuftragStatus = 50 AND SonstKey = @LieferscheinNr
+    DELETE FROM Auftrag_Druckdatum WHERE AuftragNr = @AuftragNr AND Status = 50 AND Nummer = @LieferscheinNr
+    DELETE FROM Auftrag_MWSTSaetze WHERE AuftragNr = @AuftragNr AND Status = 50 AND SonstKey = @LieferscheinNr
+    DELETE FROM Auftrag_SonstDaten WHERE AuftragNr = @AuftragNr AND Status = 50 AND SonstKey = @LieferscheinNr
+    DELETE FROM Auftrag_Lieferschein WHERE Lieferschein_AuftragNr = @AuftragNr AND LieferscheinNr = @LieferscheinNr
+END
+GO
+-- AB_GetGroesstenZaehler (evrovanProjektauftrag.AB_GetGrösstenZählerVonAllen): the running counter
+-- (LfdZaehler) for a new position, above every counter of the positions' tables, above @Zaehler
+-- and above the last one given out, which is kept (Vorgaben AB_LetzterLfdZaehler) so that rows
+-- not saved yet don't get the same one twice.
+CREATE PROCEDURE [dbo].[AB_GetGroesstenZaehler] @Zaehler int, @ResultZaehler int OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT @ResultZaehler = MAX(z) FROM (
+        SELECT MAX(LfdZaehler) AS z FROM Auftrag_Positionen UNION ALL SELECT MAX(LfdZaehler) FROM Auftrag_Positionen_Angebot
+        UNION ALL SELECT MAX(LfdZaehler) FROM Auftrag_Positionen_Lieferscheine UNION ALL SELECT MAX(LfdZaehler) FROM Auftrag_Positionen_Rechnungen
+        UNION ALL SELECT MAX(LfdZaehler) FROM Auftrag_Positionen_Gutschriften
+        UNION ALL SELECT CAST(CAST(Wert AS nvarchar(20)) AS int) FROM Vorgaben WHERE Feldname = N'AB_LetzterLfdZaehler'
+        UNION ALL SELECT @Zaehler) AS t
+    SET @ResultZaehler = ISNULL(@ResultZaehler, 0) + 1
+    DELETE FROM Vorgaben WHERE Feldname = N'AB_LetzterLfdZaehler'
+    INSERT INTO Vorgaben (Feldname, Wert) VALUES (N'AB_LetzterLfdZaehler', CAST(@ResultZaehler AS nvarchar(20)))
+END
+GO
+-- AB_GetGroesstenZaehler_WPF (the same with an order number): the counter above every counter of
+-- that order's positions and above @Zaehler.
+CREATE PROCEDURE [dbo].[AB_GetGroesstenZaehler_WPF] @AuftragNr varchar(10), @Zaehler int, @ResultZaehler int OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT @ResultZaehler = MAX(z) FROM (
+        SELECT MAX(LfdZaehler) AS z FROM Auftrag_Positionen WHERE AuftragNr = @AuftragNr
+        UNION ALL SELECT MAX(LfdZaehler) FROM Auftrag_Positionen_Angebot WHERE AuftragNr = @AuftragNr
+        UNION ALL SELECT MAX(LfdZaehler) FROM Auftrag_Positionen_Lieferscheine WHERE AuftragNr = @AuftragNr
+        UNION ALL SELECT MAX(LfdZaehler) FROM Auftrag_Positionen_Rechnungen WHERE AuftragNr = @AuftragNr
+        UNION ALL SELECT MAX(LfdZaehler) FROM Auftrag_Positionen_Gutschriften WHERE AuftragNr = @AuftragNr
+        UNION ALL SELECT @Zaehler) AS t
+    SET @ResultZaehler = ISNULL(@ResultZaehler, 0) + 1
+END
+GO
+-- Auftrag_Renumber (clsPositionCollection.RenumberDB): the positions of one document (status and
+-- key as AB_GetPositionenSourceSQL selects them) from @AbLfdNummer on are numbered one after the
+-- other from @NeueLfdNummer, in their order (six digits, FormatLfdNummer). With @NurNACHTRKZ
+-- (Auftrag_Renumber_WPF) an offer's positions are those of the offer @SonstKey.
+CREATE PROCEDURE [dbo].[Auftrag_Renumber] @AuftragStatus int, @AuftragNr varchar(10), @SonstKey varchar(10), @AbLfdNummer varchar(12),
+    @NeueLfdNummer int, @NurNACHTRKZ bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    DROP TABLE IF EXISTS #Renumber
+    CREATE TABLE #Renumber (LfdZaehler int, LfdNummer varchar(12))
+    IF @AuftragStatus IN (10, 20)
+        INSERT INTO #Renumber (LfdZaehler, LfdNummer) SELECT LfdZaehler, LfdNummer FROM Auftrag_Positionen_Angebot
+        WHERE AuftragNr = @AuftragNr AND LfdNummer >= @AbLfdNummer AND (@NurNACHTRKZ = 0 OR NACHTRKZ = @SonstKey)
+    ELSE IF @AuftragStatus IN (30, 40, 70)
+        INSERT INTO #Renumber (LfdZaehler, LfdNummer) SELECT LfdZaehler, LfdNummer FROM Auftrag_Positionen
+        WHERE AuftragNr = @AuftragNr AND LfdNummer >= @AbLfdNummer
+    ELSE IF @AuftragStatus = 50
+        INSERT INTO #Renumber (LfdZaehler, LfdNummer) SELECT LfdZaehler, LfdNummer FROM Auftrag_Positionen_Lieferscheine
+        WHERE AuftragNr = @AuftragNr AND LieferscheinNummer = @SonstKey AND LfdNummer >= @AbLfdNummer
+    ELSE IF @AuftragStatus = 60
+        INSERT INTO #Renumber (LfdZaehler, LfdNummer) SELECT LfdZaehler, LfdNummer FROM Auftrag_Positionen_Rechnungen
+        WHERE AuftragNr = @AuftragNr AND RechnungNummer = @SonstKey AND LfdNummer >= @AbLfdNummer
+    ELSE IF @AuftragStatus = 80
+        INSERT INTO #Renumber (LfdZaehler, LfdNummer) SELECT LfdZaehler, LfdNummer FROM Auftrag_Positionen_Gutschriften
+        WHERE AuftragNr = @AuftragNr AND GutschriftNummer = @SonstKey AND LfdNummer >= @AbLfdNummer
+    -- The new number of a row: the start plus the rows before it.
+    SELECT r.LfdZaehler, RIGHT(N'000000' + CAST(@NeueLfdNummer + (SELECT COUNT(*) FROM #Renumber v WHERE v.LfdNummer < r.LfdNummer
+        OR (v.LfdNummer = r.LfdNummer AND v.LfdZaehler < r.LfdZaehler)) AS nvarchar(12)), 6) AS LfdNummer INTO #RenumberNeu FROM #Renumber r
+    IF @AuftragStatus IN (10, 20)
+        UPDATE p SET LfdNummer = n.LfdNummer FROM Auftrag_Positionen_Angebot p INNER JOIN #RenumberNeu n ON n.LfdZaehler = p.LfdZaehler
+        WHERE p.AuftragNr = @AuftragNr
+    ELSE IF @AuftragStatus IN (30, 40, 70)
+        UPDATE p SET LfdNummer = n.LfdNummer FROM Auftrag_Positionen p INNER JOIN #RenumberNeu n ON n.LfdZaehler = p.LfdZaehler
+        WHERE p.AuftragNr = @AuftragNr
+    ELSE IF @AuftragStatus = 50
+        UPDATE p SET LfdNummer = n.LfdNummer FROM Auftrag_Positionen_Lieferscheine p INNER JOIN #RenumberNeu n ON n.LfdZaehler = p.LfdZaehler
+        WHERE p.AuftragNr = @AuftragNr AND p.LieferscheinNummer = @SonstKey
+    ELSE IF @AuftragStatus = 60
+        UPDATE p SET LfdNummer = n.LfdNummer FROM Auftrag_Positionen_Rechnungen p INNER JOIN #RenumberNeu n ON n.LfdZaehler = p.LfdZaehler
+        WHERE p.AuftragNr = @AuftragNr AND p.RechnungNummer = @SonstKey
+    ELSE IF @AuftragStatus = 80
+        UPDATE p SET LfdNummer = n.LfdNummer FROM Auftrag_Positionen_Gutschriften p INNER JOIN #RenumberNeu n ON n.LfdZaehler = p.LfdZaehler
+        WHERE p.AuftragNr = @AuftragNr AND p.GutschriftNummer = @SonstKey
+    DROP TABLE #RenumberNeu
+    DROP TABLE #Renumber
+END
+GO
+CREATE PROCEDURE [dbo].[Auftrag_Renumber_WPF] @AuftragStatus int, @AuftragNr varchar(10), @SonstKey varchar(10), @AbLfdNummer varchar(12), @NeueLfdNummer int
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC Auftrag_Renumber @AuftragStatus, @AuftragNr, @SonstKey, @AbLfdNummer, @NeueLfdNummer, 1
+END
+GO
+-- AB_AngebotPos_In_Auftrag (evrovanProjektauftrag.Move_Auftrag_Positionen_Angebot_In_Auftrag_Positionen):
+-- the offer's positions not taken over yet (In_Auftrag_Positionen_gemovt) go into the order's
+-- positions (Auftrag_Positionen) under their counter, with their sub-positions, remarks and RALDEREL
+-- rows (status 20 becomes 40), and are marked as taken over. Positions the order already has keep
+-- their place: the new ones then follow the last one. One row: Geändert (positions taken over) and
+-- PosVorhanden (the order had positions before). _WPF: only the offer @NACHTRKZ.
+CREATE PROCEDURE [dbo].[AB_AngebotPos_In_Auftrag] @AuftragNr varchar(10), @NACHTRKZ varchar(10) = NULL
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @PosVorhanden bit = 0, @Geändert bit = 0, @Letzte int = 0
+    IF EXISTS (SELECT LfdZaehler FROM Auftrag_Positionen WHERE AuftragNr = @AuftragNr) SET @PosVorhanden = 1
+    DROP TABLE IF EXISTS #AngebotPos
+    SELECT a.LfdZaehler, a.LfdNummer INTO #AngebotPos FROM Auftrag_Positionen_Angebot a
+    WHERE a.AuftragNr = @AuftragNr AND ISNULL(a.In_Auftrag_Positionen_gemovt, 0) = 0 AND (@NACHTRKZ IS NULL OR a.NACHTRKZ = @NACHTRKZ)
+      AND NOT EXISTS (SELECT p.LfdZaehler FROM Auftrag_Positionen p WHERE p.AuftragNr = a.AuftragNr AND p.LfdZaehler = a.LfdZaehler)
+    IF EXISTS (SELECT LfdZaehler FROM #AngebotPos)
+    BEGIN
+        SET @Geändert = 1
+        SELECT @Letzte = ISNULL(MAX(CAST(LfdNummer AS int)), 0) FROM Auftrag_Positionen WHERE AuftragNr = @AuftragNr AND ISNUMERIC(LfdNummer) = 1
+        INSERT INTO Auftrag_Positionen (AuftragNr, LfdZaehler, LfdNummer, UB, AUSNR, ZZ3, ZZ4, MENGE, EINHEIT, EP, ZEITANS, EPANTEL1, EPANTEL2,
+        EPANTEL3, EPANTEL4, EPANTEL5, EPANTEL6, GP, Kurz1, Kurz2, Kurz3, Kurz4, Kurz5, Kurz6, Kurz7, Kurz8, Kurz9,
+        POSART1, POSART2, Gruppe, LVGRART, KENNWORT, AUFABDM, PAUSCH, Posi, STLNR, VN, KNR1, KNR2, KNR3, KNR4, KNR5,
+        KNR6, KNR7, KNR8, KNR9, POSTYP, POSSTAT, EPAUFGL, ZUSCHLAG, WIEVOR, KZFRMENG, MA, NACHTRKZ, TA, TB, TEXTSYST,
+        AUFABFAK, AuftragsBearbeitungFelder, HKZ, LohnMinuten, PreisProLohnMinute, PreisProStdDurchschnitt,
+        Gemeinkosten, LohngebKosten, ArtikelNummer, BestellNummer, MATCHCODE, Suchwort, MengeAufmass,
+        [VonAufmassBlätter], MengeLieferschein, VonLieferschein, DataNorm, Multi, StundenBetrag, StundenAnzahl,
+        ProzentZuAbschlag, Langtext, ArtikelAuswahl, ZeilenTyp, VonLfdNr, BisLfdNr, PaketPreis, PaketPreisMat,
+        PaketPreisLohn, PaketMenge, ZuschlagAufLohnMatBeides, PreisInfoArt, PreisInfoPreis, VonLfdZaehler,
+        BisLfdZaehler, Kennung, ZuschlagNormAltEvtlKennung, KennungString, KURZAN, OZ28, GaebEP, GaebGB, Zu_Material,
+        Zu_Lohn, OZ, Zu_Fremd, ZuschlagGruppe, [AuslösungProStd], KalkIstOK, Ausblenden, ChildsClosed,
+        ZugangLagerGebucht, AbgangLagerGebucht, GAEB_FrMenge, HatUnterPos, LohnMinutenEigen, LohnMinutenFremd,
+        MinutenWahl, Zu_Lohn_EK, Zu_Material_EK, Zu_Fremd_EK, LfdNrTmp, TmpFormatZahl, LieferMontierenText, Zeitmarke,
+        Para35Anteil, KalkManuellNichtOk, BruttoPreis, MWSTID)
+        SELECT AuftragNr, LfdZaehler, LfdNummer, UB, AUSNR, ZZ3, ZZ4, MENGE, EINHEIT, EP, ZEITANS, EPANTEL1, EPANTEL2,
+        EPANTEL3, EPANTEL4, EPANTEL5, EPANTEL6, GP, Kurz1, Kurz2, Kurz3, Kurz4, Kurz5, Kurz6, Kurz7, Kurz8, Kurz9,
+        POSART1, POSART2, Gruppe, LVGRART, KENNWORT, AUFABDM, PAUSCH, Posi, STLNR, VN, KNR1, KNR2, KNR3, KNR4, KNR5,
+        KNR6, KNR7, KNR8, KNR9, POSTYP, POSSTAT, EPAUFGL, ZUSCHLAG, WIEVOR, KZFRMENG, MA, NACHTRKZ, TA, TB, TEXTSYST,
+        AUFABFAK, AuftragsBearbeitungFelder, HKZ, LohnMinuten, PreisProLohnMinute, PreisProStdDurchschnitt,
+        Gemeinkosten, LohngebKosten, ArtikelNummer, BestellNummer, MATCHCODE, Suchwort, MengeAufmass,
+        [VonAufmassBlätter], MengeLieferschein, VonLieferschein, DataNorm, Multi, StundenBetrag, StundenAnzahl,
+        ProzentZuAbschlag, Langtext, ArtikelAuswahl, ZeilenTyp, VonLfdNr, BisLfdNr, PaketPreis, PaketPreisMat,
+        PaketPreisLohn, PaketMenge, ZuschlagAufLohnMatBeides, PreisInfoArt, PreisInfoPreis, VonLfdZaehler,
+        BisLfdZaehler, Kennung, ZuschlagNormAltEvtlKennung, KennungString, KURZAN, OZ28, GaebEP, GaebGB, Zu_Material,
+        Zu_Lohn, OZ, Zu_Fremd, ZuschlagGruppe, [AuslösungProStd], KalkIstOK, Ausblenden, ChildsClosed,
+        ZugangLagerGebucht, AbgangLagerGebucht, GAEB_FrMenge, HatUnterPos, LohnMinutenEigen, LohnMinutenFremd,
+        MinutenWahl, Zu_Lohn_EK, Zu_Material_EK, Zu_Fremd_EK, LfdNrTmp, TmpFormatZahl, LieferMontierenText, Zeitmarke,
+        Para35Anteil, KalkManuellNichtOk, BruttoPreis, MWSTID
+        FROM Auftrag_Positionen_Angebot WHERE AuftragNr = @AuftragNr AND LfdZaehler IN (SELECT LfdZaehler FROM #AngebotPos)
+        IF @PosVorhanden = 1
+            UPDATE Auftrag_Positionen SET LfdNummer = RIGHT(N'000000' + CAST(@Letzte + (SELECT COUNT(*) FROM #AngebotPos n WHERE n.LfdNummer < Auftrag_Positionen.LfdNummer
+                OR (n.LfdNummer = Auftrag_Positionen.LfdNummer AND n.LfdZaehler <= Auftrag_Positionen.LfdZaehler)) AS nvarchar(12)), 6)
+            WHERE AuftragNr = @AuftragNr AND LfdZaehler IN (SELECT LfdZaehler FROM #AngebotPos)
+        INSERT INTO Auftrag_Pos_UnterPos_1 (AuftragNr, Status, LfdZaehler, LfdNummer, Menge, EINHEIT, Kennung, KennungString, LohnMinuten,
+            PreisProLohnMinute, Gemeinkosten, LohngebKosten, AuslösungProStd, HKZ, ArtikelNummer, BestellNummer, MATCHCODE, EP, PrBrutto,
+            ZuschlagGruppe, ZuschlagAufLohnMatBeides, ZuschlagNormAltEvtlKennung, Multi, Kurz, Langtext, Lagerware, LohnMinutenEigen,
+            LohnMinutenFremd, MinutenWahl, Zeilentyp, Para35Anteil, UPosLfdZaehler, MWSTID)
+        SELECT AuftragNr, 40, LfdZaehler, LfdNummer, Menge, EINHEIT, Kennung, KennungString, LohnMinuten,
+            PreisProLohnMinute, Gemeinkosten, LohngebKosten, AuslösungProStd, HKZ, ArtikelNummer, BestellNummer, MATCHCODE, EP, PrBrutto,
+            ZuschlagGruppe, ZuschlagAufLohnMatBeides, ZuschlagNormAltEvtlKennung, Multi, Kurz, Langtext, Lagerware, LohnMinutenEigen,
+            LohnMinutenFremd, MinutenWahl, Zeilentyp, Para35Anteil, UPosLfdZaehler, MWSTID
+        FROM Auftrag_Pos_UnterPos_1 WHERE AuftragNr = @AuftragNr AND Status = 20 AND LfdZaehler IN (SELECT LfdZaehler FROM #AngebotPos)
+        INSERT INTO Auftrag_Pos_Bemerkung_1 (AuftragNr, Status, LfdZaehler, Bemerkung)
+        SELECT AuftragNr, 40, LfdZaehler, Bemerkung FROM Auftrag_Pos_Bemerkung_1
+        WHERE AuftragNr = @AuftragNr AND Status = 20 AND LfdZaehler IN (SELECT LfdZaehler FROM #AngebotPos)
+        INSERT INTO Auftrag_Pos_RALDERELPos (AuftragNr, LfdZaehler, LfdNummer, KapitelTeilID, BaugruppeTeilID, BauelementTeilID, LeistungID,
+            Ausführung, Zyklus, LohnminutenAbsolut, Lohnminuten, FaktorGrundLohnminuten, Grundlohnminuten, ErgebnisLohnminuten)
+        SELECT AuftragNr, LfdZaehler, LfdNummer, KapitelTeilID, BaugruppeTeilID, BauelementTeilID, LeistungID,
+            Ausführung, Zyklus, LohnminutenAbsolut, Lohnminuten, FaktorGrundLohnminuten, Grundlohnminuten, ErgebnisLohnminuten
+        FROM Auftrag_Pos_RALDERELPos_Angebot WHERE AuftragNr = @AuftragNr AND LfdZaehler IN (SELECT LfdZaehler FROM #AngebotPos)
+        INSERT INTO Auftrag_Pos_RALDERELPos_UPos_1 (AuftragNr, Status, LfdZaehler, UPosLfdNummer, LfdNummer, KapitelTeilID, BaugruppeTeilID,
+            BauelementTeilID, LeistungID, Ausführung, Zyklus, LohnminutenAbsolut, Lohnminuten, FaktorGrundLohnminuten, Grundlohnminuten, ErgebnisLohnminuten)
+        SELECT AuftragNr, 40, LfdZaehler, UPosLfdNummer, LfdNummer, KapitelTeilID, BaugruppeTeilID,
+            BauelementTeilID, LeistungID, Ausführung, Zyklus, LohnminutenAbsolut, Lohnminuten, FaktorGrundLohnminuten, Grundlohnminuten, ErgebnisLohnminuten
+        FROM Auftrag_Pos_RALDERELPos_UPos_1 WHERE AuftragNr = @AuftragNr AND Status = 20 AND LfdZaehler IN (SELECT LfdZaehler FROM #AngebotPos)
+        UPDATE Auftrag_Positionen_Angebot SET In_Auftrag_Positionen_gemovt = 1
+        WHERE AuftragNr = @AuftragNr AND LfdZaehler IN (SELECT LfdZaehler FROM #AngebotPos)
+    END
+    DROP TABLE #AngebotPos
+    SELECT @Geändert AS Geändert, @PosVorhanden AS PosVorhanden
+END
+GO
+CREATE PROCEDURE [dbo].[AB_AngebotPos_In_Auftrag_WPF] @NACHTRKZ varchar(10), @AuftragNr varchar(10)
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC AB_AngebotPos_In_Auftrag @AuftragNr, @NACHTRKZ
+END
+GO
+-- AB_AufmassKopieren (evrovanProjektauftrag.AufmassblattKopieren): measurement sheet @VonBlatt of
+-- the order copied to sheet @NachBlatt (its head made if missing), quantities, their detail
+-- lines and file links; what @NachBlatt held before is replaced.
+CREATE PROCEDURE [dbo].[AB_AufmassKopieren] @AuftragNr nvarchar(10), @VonBlatt nvarchar(8), @NachBlatt nvarchar(8)
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF NOT EXISTS (SELECT BlattNr FROM Auftrag_Aufmaß WHERE Aufmass_AuftragNr = @AuftragNr AND BlattNr = @NachBlatt)
+        INSERT INTO Auftrag_Aufmaß (Aufmass_AuftragNr, BlattNr, Datum, Erläuterung, KontrolleZuBlattNr)
+        SELECT Aufmass_AuftragNr, @NachBlatt, Datum, Erläuterung, KontrolleZuBlattNr FROM Auftrag_Aufmaß WHERE Aufmass_AuftragNr = @AuftragNr AND BlattNr = @VonBlatt
+    DELETE FROM Auftrag_Aufmaß_Mengen WHERE Aufmaß_Mengen_AuftragNr = @AuftragNr AND BlattNr = @NachBlatt
+    DELETE FROM Auftrag_Aufmass_Mengen_Details WHERE AuftragNr = @AuftragNr AND BlattNr = @NachBlatt
+    DELETE FROM Auftrag_Aufmaß_Dateilinks WHERE AuftragNr = @AuftragNr AND BlattNr = @NachBlatt
+    INSERT INTO Auftrag_Aufmaß_Mengen (Aufmaß_Mengen_AuftragNr, BlattNr, Auftrag_Position_AuftragNr, Position_LfdZaehler, Menge, BerechnungsFeld, SortKey)
+    SELECT Aufmaß_Mengen_AuftragNr, @NachBlatt, Auftrag_Position_AuftragNr, Position_LfdZaehler, Menge, BerechnungsFeld, SortKey
+    FROM Auftrag_Aufmaß_Mengen WHERE Aufmaß_Mengen_AuftragNr = @AuftragNr AND BlattNr = @VonBlatt
+    INSERT INTO Auftrag_Aufmass_Mengen_Details (AuftragNr, BlattNr, LfdZaehler, ZeileNr, [Index], REB_FormelNr, Faktor, Kennzeichen, BerechnungsFeld, Ergebnis, Bemerkung)
+    SELECT AuftragNr, @NachBlatt, LfdZaehler, ZeileNr, [Index], REB_FormelNr, Faktor, Kennzeichen, BerechnungsFeld, Ergebnis, Bemerkung
+    FROM Auftrag_Aufmass_Mengen_Details WHERE AuftragNr = @AuftragNr AND BlattNr = @VonBlatt
+    INSERT INTO Auftrag_Aufmaß_Dateilinks (AuftragNr, BlattNr, PosLfdZaehler, LfdNr, Dateiname, Drucken, DateitypID)
+    SELECT AuftragNr, @NachBlatt, PosLfdZaehler, LfdNr, Dateiname, Drucken, DateitypID
+    FROM Auftrag_Aufmaß_Dateilinks WHERE AuftragNr = @AuftragNr AND BlattNr = @VonBlatt
+END
+GO
+-- AB_LagerMengenPruefen (evrovanProjektauftragLager.LagermengenPrüfen): the check's work rows get
+-- the stock of their article in their store before and after the booking (all rows of the same
+-- article and store together), the minimum stock, the differences that the caller tests
+-- (DiffBestand < 0: stock goes negative; DiffMinBestand < 0: below its minimum) and the article's
+-- sales prices; each row is marked for booking.
+CREATE PROCEDURE [dbo].[AB_LagerMengenPruefen] @ProgID varchar(20), @AuftragNr varchar(10), @AuftragStatus int, @SonstKey varchar(10)
+AS
+BEGIN
+    SET NOCOUNT ON
+    UPDATE TMPAuftrag_LagerMengePruefen SET
+        LagerBestandVorBuchung = ISNULL((SELECT SUM(k.Lagerbestand) FROM LagerKopf k WHERE k.HKZ = TMPAuftrag_LagerMengePruefen.HKZ
+            AND k.BestellNr = TMPAuftrag_LagerMengePruefen.BestellNr AND k.Lagernummer = TMPAuftrag_LagerMengePruefen.Lager AND k.Gelöscht = 0), 0),
+        LagerMinBestand = ISNULL((SELECT SUM(k.[Min Bestand]) FROM LagerKopf k WHERE k.HKZ = TMPAuftrag_LagerMengePruefen.HKZ
+            AND k.BestellNr = TMPAuftrag_LagerMengePruefen.BestellNr AND k.Lagernummer = TMPAuftrag_LagerMengePruefen.Lager AND k.Gelöscht = 0), 0),
+        ListenVK = (SELECT TOP 1 a.VKListe FROM Artikel a WHERE a.HKZ = TMPAuftrag_LagerMengePruefen.HKZ AND a.BestellNr = TMPAuftrag_LagerMengePruefen.BestellNr),
+        ZuschlagVK = (SELECT TOP 1 a.VKZuschlag FROM Artikel a WHERE a.HKZ = TMPAuftrag_LagerMengePruefen.HKZ AND a.BestellNr = TMPAuftrag_LagerMengePruefen.BestellNr),
+        VKMulti = (SELECT TOP 1 a.VKMulti FROM Artikel a WHERE a.HKZ = TMPAuftrag_LagerMengePruefen.HKZ AND a.BestellNr = TMPAuftrag_LagerMengePruefen.BestellNr),
+        LagerBuchen = 1
+    WHERE ProgID = @ProgID AND AuftragNr = @AuftragNr AND AuftragStatus = @AuftragStatus AND SonstKey = @SonstKey
+    UPDATE TMPAuftrag_LagerMengePruefen SET
+        LagerBestandNachBuchung = LagerBestandVorBuchung - (SELECT SUM(ISNULL(t.Menge, 0)) FROM TMPAuftrag_LagerMengePruefen t WHERE t.ProgID = @ProgID
+            AND t.AuftragNr = @AuftragNr AND t.AuftragStatus = @AuftragStatus AND t.SonstKey = @SonstKey AND t.HKZ = TMPAuftrag_LagerMengePruefen.HKZ
+            AND t.BestellNr = TMPAuftrag_LagerMengePruefen.BestellNr AND ISNULL(t.Lager, 0) = ISNULL(TMPAuftrag_LagerMengePruefen.Lager, 0)),
+        BestandWarNegativ = CASE WHEN LagerBestandVorBuchung < 0 THEN 1 ELSE 0 END
+    WHERE ProgID = @ProgID AND AuftragNr = @AuftragNr AND AuftragStatus = @AuftragStatus AND SonstKey = @SonstKey
+    UPDATE TMPAuftrag_LagerMengePruefen SET DiffBestand = LagerBestandNachBuchung, DiffMinBestand = LagerBestandNachBuchung - LagerMinBestand
+    WHERE ProgID = @ProgID AND AuftragNr = @AuftragNr AND AuftragStatus = @AuftragStatus AND SonstKey = @SonstKey
+END
+GO
+-- DebiKredi_Umstellen (068's FiBuUmstellung.VersionSetzen): the version of the finance modules
+-- (debtors, creditors, account control) that the program runs, as the settings
+-- EvrovanModul_Debitoren/_Kreditoren/_Kontoüberwachung hold it (10 the old, 12 the new ones).
+CREATE PROCEDURE [dbo].[DebiKredi_Umstellen] @Version int
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM Vorgaben WHERE Feldname IN (N'EvrovanModul_Debitoren', N'EvrovanModul_Kreditoren', N'EvrovanModul_Kontoüberwachung')
+    INSERT INTO Vorgaben (Feldname, Wert) VALUES (N'EvrovanModul_Debitoren', CAST(@Version AS nvarchar(10)))
+    INSERT INTO Vorgaben (Feldname, Wert) VALUES (N'EvrovanModul_Kreditoren', CAST(@Version AS nvarchar(10)))
+    INSERT INTO Vorgaben (Feldname, Wert) VALUES (N'EvrovanModul_Kontoüberwachung', CAST(@Version AS nvarchar(10)))
+END
+GO
+
+-- 064_QuateroLager: the stock value of a store (-1: all), a dealer ("*": all) and a shelf ("*": all),
+-- from the article's purchase price (EK per PreisPer units) and from the average purchase price of
+-- the stock head; only positive stock counts (Lager_Funktionen.DatenBerechnen.GetLagerWert).
+CREATE PROCEDURE [dbo].[Lager_GetLagerWert] @IN_Lager int, @IN_HKZ varchar(4), @IN_Fach varchar(50)
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT ISNULL(SUM(k.Lagerbestand * ISNULL(a.EK, 0) / (CASE WHEN ISNULL(a.PreisPer, 0) = 0 THEN 1 ELSE a.PreisPer END)), 0) AS LagerwertArtikelEK,
+           ISNULL(SUM(k.Lagerbestand * ISNULL(k.DurchschnittEK, 0)), 0) AS LagerwertDurchEK
+    FROM LagerKopf k LEFT JOIN Artikel a ON a.Nummer = k.ArtikelIdent
+    WHERE ISNULL(k.Gelöscht, 0) = 0 AND k.Lagerbestand > 0
+      AND (@IN_Lager = -1 OR k.Lagernummer = @IN_Lager)
+      AND (@IN_HKZ = '*' OR @IN_HKZ = '' OR k.HKZ = @IN_HKZ)
+      AND (@IN_Fach = '*' OR @IN_Fach = '' OR k.[Lagerfach Nr] = @IN_Fach)
+END
+GO
+-- What an article (HKZ, order number) is worth in the ordering (102's BestellKopf/BestellElemente):
+-- "ordered" are the lines sent to the supplier (Bestellt) whose goods haven't all come, less what
+-- was delivered; "planned" is what order lines take from stock (LagerMenge) and haven't booked out
+-- yet (LagerGebucht), for one transaction ("AB <order>", "RG <small order>": the head's BestellInfo)
+-- or all (''). With @IN_VerplantMitRefrenzMengen the articles sharing the article's reference number
+-- (Artikel.RevNummer) count too. Lager_Funktionen.DatenBerechnen, 022/051's order positions, 096.
+CREATE PROCEDURE [dbo].[Bestellung_GetBestellteMengeFuerArtikel] @IN_HKZ varchar(4), @IN_BestellNr varchar(30), @IN_VerplantMitRefrenzMengen bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT ISNULL(SUM(ISNULL(e.Stueck, 0) - ISNULL(e.LieferMenge, 0)), 0) AS BestellteMenge
+    FROM BestellElemente e INNER JOIN BestellKopf k ON k.Nummer = e.KopfNummer
+    WHERE e.Bestellt <> 0 AND e.Ware_Gekommen = 0 AND k.Abgeschlossen = 0
+      AND ((e.HKZ = @IN_HKZ AND e.BestellNummer = @IN_BestellNr)
+        OR (@IN_VerplantMitRefrenzMengen = 1 AND EXISTS (SELECT 1 FROM Artikel r INNER JOIN Artikel a ON a.RevNummer = r.RevNummer
+              WHERE a.HKZ = @IN_HKZ AND a.BestellNr = @IN_BestellNr AND ISNULL(a.RevNummer, '') <> '' AND r.HKZ = e.HKZ AND r.BestellNr = e.BestellNummer)))
+END
+GO
+CREATE PROCEDURE [dbo].[Bestellung_GetVerplanteMengeFuerArtikel] @IN_HKZ varchar(4), @IN_BestellNr varchar(30), @IN_VerplantMitRefrenzMengen bit = 0, @IN_VorgangsNummer varchar(20) = ''
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT ISNULL(SUM(ISNULL(e.LagerMenge, 0)), 0) AS VerplanteMenge
+    FROM BestellElemente e INNER JOIN BestellKopf k ON k.Nummer = e.KopfNummer
+    WHERE e.LagerGebucht = 0 AND ISNULL(e.LagerMenge, 0) <> 0
+      AND (ISNULL(@IN_VorgangsNummer, '') = '' OR k.BestellInfo = @IN_VorgangsNummer)
+      AND ((e.HKZ = @IN_HKZ AND e.BestellNummer = @IN_BestellNr)
+        OR (@IN_VerplantMitRefrenzMengen = 1 AND EXISTS (SELECT 1 FROM Artikel r INNER JOIN Artikel a ON a.RevNummer = r.RevNummer
+              WHERE a.HKZ = @IN_HKZ AND a.BestellNr = @IN_BestellNr AND ISNULL(a.RevNummer, '') <> '' AND r.HKZ = e.HKZ AND r.BestellNr = e.BestellNummer)))
+END
+GO
+-- The orders behind the ordered / planned quantity, one row each (Nummer opens the order), with an
+-- Info line for the article's stock info.
+CREATE PROCEDURE [dbo].[Bestellung_GetVorgängeFuer_BestellteMengeFuerArtikel] @IN_HKZ varchar(4), @IN_BestellNr varchar(30), @IN_VerplantMitRefrenzMengen bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT k.Nummer, k.Bezeichnung, k.BestellInfo, k.BestellDatum, k.LieferDatum,
+           SUM(ISNULL(e.Stueck, 0) - ISNULL(e.LieferMenge, 0)) AS Menge,
+           'Bestellung ' + k.Nummer + ': ' + CAST(SUM(ISNULL(e.Stueck, 0) - ISNULL(e.LieferMenge, 0)) AS varchar(30)) AS Info
+    FROM BestellElemente e INNER JOIN BestellKopf k ON k.Nummer = e.KopfNummer
+    WHERE e.Bestellt <> 0 AND e.Ware_Gekommen = 0 AND k.Abgeschlossen = 0
+      AND ((e.HKZ = @IN_HKZ AND e.BestellNummer = @IN_BestellNr)
+        OR (@IN_VerplantMitRefrenzMengen = 1 AND EXISTS (SELECT 1 FROM Artikel r INNER JOIN Artikel a ON a.RevNummer = r.RevNummer
+              WHERE a.HKZ = @IN_HKZ AND a.BestellNr = @IN_BestellNr AND ISNULL(a.RevNummer, '') <> '' AND r.HKZ = e.HKZ AND r.BestellNr = e.BestellNummer)))
+    GROUP BY k.Nummer, k.Bezeichnung, k.BestellInfo, k.BestellDatum, k.LieferDatum
+    ORDER BY k.LieferDatum, k.Nummer
+END
+GO
+CREATE PROCEDURE [dbo].[Bestellung_GetVorgängeFuer_VerplanteMengeFuerArtikel] @IN_HKZ varchar(4), @IN_BestellNr varchar(30), @IN_VerplantMitRefrenzMengen bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT k.Nummer, k.Bezeichnung, k.BestellInfo, k.BestellDatum, k.LieferDatum,
+           SUM(ISNULL(e.LagerMenge, 0)) AS Menge,
+           'Verplant ' + ISNULL(k.BestellInfo, k.Nummer) + ': ' + CAST(SUM(ISNULL(e.LagerMenge, 0)) AS varchar(30)) AS Info
+    FROM BestellElemente e INNER JOIN BestellKopf k ON k.Nummer = e.KopfNummer
+    WHERE e.LagerGebucht = 0 AND ISNULL(e.LagerMenge, 0) <> 0
+      AND ((e.HKZ = @IN_HKZ AND e.BestellNummer = @IN_BestellNr)
+        OR (@IN_VerplantMitRefrenzMengen = 1 AND EXISTS (SELECT 1 FROM Artikel r INNER JOIN Artikel a ON a.RevNummer = r.RevNummer
+              WHERE a.HKZ = @IN_HKZ AND a.BestellNr = @IN_BestellNr AND ISNULL(a.RevNummer, '') <> '' AND r.HKZ = e.HKZ AND r.BestellNr = e.BestellNummer)))
+    GROUP BY k.Nummer, k.Bezeichnung, k.BestellInfo, k.BestellDatum, k.LieferDatum
+    ORDER BY k.LieferDatum, k.Nummer
+END
+GO
+-- The earliest delivery date of the article's open orders.
+CREATE PROCEDURE [dbo].[Bestellung_GetLieferDatumFuerArtikel] @IN_HKZ varchar(4), @IN_BestellNr varchar(30)
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT CAST(MIN(k.LieferDatum) AS datetime) AS Lieferdatum
+    FROM BestellElemente e INNER JOIN BestellKopf k ON k.Nummer = e.KopfNummer
+    WHERE e.Bestellt <> 0 AND e.Ware_Gekommen = 0 AND k.Abgeschlossen = 0 AND k.LieferDatum IS NOT NULL
+      AND e.HKZ = @IN_HKZ AND e.BestellNummer = @IN_BestellNr
+    HAVING MIN(k.LieferDatum) IS NOT NULL
+END
+GO
+-- What of the article's stock is free: the stock of the store (0: all stores), less what is planned
+-- when planned quantities aren't booked out at once (@IN_Lager_VerplantVonBestandAbziehen).
+CREATE PROCEDURE [dbo].[Lager_GetDisponibleMengeFuerArtikel] @IN_HKZ varchar(4), @IN_BestellNr varchar(30), @IN_LagerNummer int,
+    @IN_Lager_VerplantVonBestandAbziehen bit, @IN_Lager_VerplantMitReferenzArtikel bit
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Bestand float, @Verplant float
+    SELECT @Bestand = ISNULL(SUM(Lagerbestand), 0) FROM LagerKopf
+    WHERE HKZ = @IN_HKZ AND BestellNr = @IN_BestellNr AND ISNULL(Gelöscht, 0) = 0 AND (@IN_LagerNummer <= 0 OR Lagernummer = @IN_LagerNummer)
+    SET @Verplant = 0
+    IF @IN_Lager_VerplantVonBestandAbziehen = 1
+        SELECT @Verplant = ISNULL(SUM(ISNULL(e.LagerMenge, 0)), 0)
+        FROM BestellElemente e
+        WHERE e.LagerGebucht = 0
+          AND ((e.HKZ = @IN_HKZ AND e.BestellNummer = @IN_BestellNr)
+            OR (@IN_Lager_VerplantMitReferenzArtikel = 1 AND EXISTS (SELECT 1 FROM Artikel r INNER JOIN Artikel a ON a.RevNummer = r.RevNummer
+                  WHERE a.HKZ = @IN_HKZ AND a.BestellNr = @IN_BestellNr AND ISNULL(a.RevNummer, '') <> '' AND r.HKZ = e.HKZ AND r.BestellNr = e.BestellNummer)))
+    SELECT @Bestand - @Verplant AS Disponibel
+END
+GO
+-- 087 Storeds: the article's stock per store, its open order lines and its planned lines.
+CREATE PROCEDURE [dbo].[Lager_GetBestandInLagerFromArtikel] @IN_HKZ varchar(4), @IN_Bestellnummer varchar(30)
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT k.Lagernummer, l.Bezeichnung, k.[Lagerfach Nr], k.Lagerbestand, k.[Min Bestand], k.DurchschnittEK
+    FROM LagerKopf k LEFT JOIN Lager l ON l.Nummer = k.Lagernummer
+    WHERE k.HKZ = @IN_HKZ AND k.BestellNr = @IN_Bestellnummer AND ISNULL(k.Gelöscht, 0) = 0
+    ORDER BY k.Lagernummer
+END
+GO
+CREATE PROCEDURE [dbo].[Bestellung_GetBestellungFromArtikel] @IN_HKZ varchar(4), @IN_Bestellnummer varchar(30)
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT k.Nummer, k.Bezeichnung, k.BestellInfo, k.BestellDatum, k.LieferDatum, e.LaufendeNummer, e.Stueck, e.LieferMenge,
+           ISNULL(e.Stueck, 0) - ISNULL(e.LieferMenge, 0) AS Offen
+    FROM BestellElemente e INNER JOIN BestellKopf k ON k.Nummer = e.KopfNummer
+    WHERE e.Bestellt <> 0 AND e.Ware_Gekommen = 0 AND k.Abgeschlossen = 0 AND e.HKZ = @IN_HKZ AND e.BestellNummer = @IN_Bestellnummer
+    ORDER BY k.LieferDatum, k.Nummer, e.LaufendeNummer
+END
+GO
+CREATE PROCEDURE [dbo].[Bestellung_GetVerplantFromArtikel] @IN_HKZ varchar(4), @IN_Bestellnummer varchar(30), @IN_VerplantMitRefrenzMengen bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT k.Nummer, k.Bezeichnung, k.BestellInfo, e.LaufendeNummer, e.HKZ, e.BestellNummer, e.LagerMenge AS Verplant
+    FROM BestellElemente e INNER JOIN BestellKopf k ON k.Nummer = e.KopfNummer
+    WHERE e.LagerGebucht = 0 AND ISNULL(e.LagerMenge, 0) <> 0
+      AND ((e.HKZ = @IN_HKZ AND e.BestellNummer = @IN_Bestellnummer)
+        OR (@IN_VerplantMitRefrenzMengen = 1 AND EXISTS (SELECT 1 FROM Artikel r INNER JOIN Artikel a ON a.RevNummer = r.RevNummer
+              WHERE a.HKZ = @IN_HKZ AND a.BestellNr = @IN_Bestellnummer AND ISNULL(a.RevNummer, '') <> '' AND r.HKZ = e.HKZ AND r.BestellNr = e.BestellNummer)))
+    ORDER BY k.Nummer, e.LaufendeNummer
+END
+GO
+
+-- 064 stock maintenance. Lager_EKCheckTMP: the articles whose purchase or list price differs from
+-- the one the stock suggests, per workstation (ProgID); ticked rows (Aktualisieren) are written
+-- into the article master by Lager_EKCheck / Lager_VKCheck.
+IF OBJECT_ID(N'dbo.Lager_EKCheckTMP') IS NULL
+CREATE TABLE [dbo].[Lager_EKCheckTMP] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProgID] VARCHAR(50) NULL, [Aktualisieren] BIT NOT NULL DEFAULT (0),
+    [HKZ] VARCHAR(4) NULL, [Bestellnr] VARCHAR(30) NULL, [Text1] VARCHAR(255) NULL, [Text2] VARCHAR(255) NULL,
+    [EKAlt] FLOAT NULL, [EkNeu] FLOAT NULL, [VkAlt] FLOAT NULL, [VKNeu] FLOAT NULL)
+GO
+-- The markups of the fixed list price by purchase price band (Lager_KalkualtionVK): an article whose
+-- EK lies from Von to Bis (0: open) gets EK plus Aufschlag percent; PreisArt 1 marks a band with a markup.
+IF OBJECT_ID(N'dbo.Artikel_Kalkulation_VKListe') IS NULL
+CREATE TABLE [dbo].[Artikel_Kalkulation_VKListe] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(255) NULL, [Von] FLOAT NULL, [Bis] FLOAT NULL,
+    [Aufschlag] FLOAT NULL, [PreisArt] INT NULL)
+GO
+-- The stock of each head as it stood before "set all to 0" (Lager_BestandSichern).
+IF OBJECT_ID(N'dbo.Lager_BestandSicherung') IS NULL
+CREATE TABLE [dbo].[Lager_BestandSicherung] (
+    [LagerArtikelIdent] INT NOT NULL PRIMARY KEY, [Lagernummer] INT NULL, [Lagerbestand] FLOAT NULL,
+    [Inventurbestand] FLOAT NULL, [GesichertAm] DATETIME NULL)
+GO
+-- Saves the stock of a store (-1: all) into Lager_BestandSicherung, or with @IN_Restore writes it back.
+CREATE PROCEDURE [dbo].[Lager_BestandSichern] @IN_Lager int, @IN_Restore bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF @IN_Restore = 1
+    BEGIN
+        UPDATE LagerKopf SET Lagerbestand = (SELECT s.Lagerbestand FROM Lager_BestandSicherung s WHERE s.LagerArtikelIdent = LagerKopf.LagerArtikelIdent)
+        WHERE (@IN_Lager = -1 OR Lagernummer = @IN_Lager)
+          AND EXISTS (SELECT 1 FROM Lager_BestandSicherung s WHERE s.LagerArtikelIdent = LagerKopf.LagerArtikelIdent)
+        RETURN
+    END
+    DELETE FROM Lager_BestandSicherung WHERE @IN_Lager = -1 OR Lagernummer = @IN_Lager
+        OR LagerArtikelIdent IN (SELECT LagerArtikelIdent FROM LagerKopf WHERE Lagernummer = @IN_Lager)
+    INSERT INTO Lager_BestandSicherung (LagerArtikelIdent, Lagernummer, Lagerbestand, Inventurbestand, GesichertAm)
+    SELECT LagerArtikelIdent, Lagernummer, Lagerbestand, Inventurbestand, GETDATE() FROM LagerKopf
+    WHERE @IN_Lager = -1 OR Lagernummer = @IN_Lager
+END
+GO
+-- The stock heads (with their articles) that the filter of LagerArtikelLöschen picks; with
+-- @Loeschen they are deleted together with their movements. @Wherestr is the form's condition on
+-- LagerKopf and Artikel.
+CREATE PROCEDURE [dbo].[Lager_DatenLöschen] @Wherestr nvarchar(max), @Loeschen bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @sql nvarchar(max)
+    IF ISNULL(@Wherestr, N'') = N'' SET @Wherestr = N'1=1'
+    CREATE TABLE #LagerLoeschen (LagerArtikelIdent int NOT NULL)
+    SET @sql = N'INSERT INTO #LagerLoeschen (LagerArtikelIdent) SELECT LagerKopf.LagerArtikelIdent FROM LagerKopf LEFT JOIN Artikel ON Artikel.Nummer = LagerKopf.ArtikelIdent WHERE ' + @Wherestr
+    EXEC (@sql)
+    SELECT LagerKopf.Lagernummer, LagerKopf.LagerArtikelIdent, LagerKopf.HKZ, LagerKopf.BestellNr, Artikel.ArtikelNummer, Artikel.MatchCode,
+           Artikel.Text1, Artikel.HauptWarenGruppe, LagerKopf.[Lagerfach Nr], LagerKopf.Lagerbestand
+    FROM LagerKopf LEFT JOIN Artikel ON Artikel.Nummer = LagerKopf.ArtikelIdent
+    WHERE LagerKopf.LagerArtikelIdent IN (SELECT LagerArtikelIdent FROM #LagerLoeschen)
+    ORDER BY LagerKopf.Lagernummer, LagerKopf.HKZ, LagerKopf.BestellNr
+    IF @Loeschen = 1
+    BEGIN
+        DELETE FROM LagerBewegungsDaten WHERE LagerArtikelIdent IN (SELECT LagerArtikelIdent FROM #LagerLoeschen)
+        DELETE FROM LagerKopf WHERE LagerArtikelIdent IN (SELECT LagerArtikelIdent FROM #LagerLoeschen)
+    END
+    DROP TABLE #LagerLoeschen
+END
+GO
+-- The stock heads of a store (-1: all) whose article link is broken: no article under ArtikelIdent
+-- with the head's HKZ and order number (Lager_Konsistenz).
+CREATE PROCEDURE [dbo].[Lager_KonsistenzCheck] @IN_Lager int
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT k.Lagernummer, k.LagerArtikelIdent, k.ArtikelIdent, k.HKZ, k.BestellNr, k.Lagerbestand
+    FROM LagerKopf k
+    WHERE (@IN_Lager = -1 OR k.Lagernummer = @IN_Lager) AND ISNULL(k.Gelöscht, 0) = 0
+      AND NOT EXISTS (SELECT 1 FROM Artikel a WHERE a.Nummer = k.ArtikelIdent AND a.HKZ = k.HKZ AND a.BestellNr = k.BestellNr)
+    ORDER BY k.Lagernummer, k.HKZ, k.BestellNr
+END
+GO
+-- The articles that stand more than once in the same store (Lager_Konsistenz, "Doppelte anzeigen").
+CREATE PROCEDURE [dbo].[Lager_DoppelCheck] @IN_Lager int
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT k.Lagernummer, k.LagerArtikelIdent, k.ArtikelIdent, k.HKZ, k.BestellNr, k.Lagerbestand
+    FROM LagerKopf k
+    WHERE (@IN_Lager = -1 OR k.Lagernummer = @IN_Lager) AND ISNULL(k.Gelöscht, 0) = 0
+      AND (SELECT COUNT(*) FROM LagerKopf d WHERE d.Lagernummer = k.Lagernummer AND d.HKZ = k.HKZ AND d.BestellNr = k.BestellNr AND ISNULL(d.Gelöscht, 0) = 0) > 1
+    ORDER BY k.Lagernummer, k.HKZ, k.BestellNr, k.LagerArtikelIdent
+END
+GO
+-- The stock heads for the export (Lager_ImportExport); @WhereStr is the form's condition on LagerKopf.
+CREATE PROCEDURE [dbo].[Lager_GetExportDaten] @WhereStr nvarchar(max)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @sql nvarchar(max)
+    IF ISNULL(@WhereStr, N'') = N'' SET @WhereStr = N'1=1'
+    SET @sql = N'SELECT LagerKopf.* FROM LagerKopf WHERE ISNULL(LagerKopf.Gelöscht, 0) = 0 AND (' + @WhereStr + N') ORDER BY LagerKopf.Lagernummer, LagerKopf.HKZ, LagerKopf.BestellNr'
+    EXEC (@sql)
+END
+GO
+-- Writes the average purchase price of the receipts since the last inventory into the article
+-- master (Netto, per PreisPer units) for every stock article of a dealer, as
+-- Lager_Funktionen.DurchschnittsEKInArtikelStammEintragen does for one.
+CREATE PROCEDURE [dbo].[Lager_DurchEKBerechnen_AlleArtikel] @IN_HKZ varchar(4), @IN_LetzteInventur datetime
+AS
+BEGIN
+    SET NOCOUNT ON
+    CREATE TABLE #DurchEK (HKZ varchar(4), BestellNr varchar(30), DurchEK float)
+    INSERT INTO #DurchEK (HKZ, BestellNr, DurchEK)
+    SELECT k.HKZ, k.BestellNr, SUM(b.Zugang * b.EK_PREIS) / SUM(b.Zugang)
+    FROM LagerBewegungsDaten b INNER JOIN LagerKopf k ON b.LagerArtikelIdent = k.LagerArtikelIdent
+    WHERE k.HKZ = @IN_HKZ AND b.Zugang > 0 AND b.Eingangsdatum >= @IN_LetzteInventur
+    GROUP BY k.HKZ, k.BestellNr
+    UPDATE Artikel SET Netto = (SELECT d.DurchEK FROM #DurchEK d WHERE d.HKZ = Artikel.HKZ AND d.BestellNr = Artikel.BestellNr)
+        * (CASE WHEN ISNULL(Artikel.PreisPer, 0) = 0 THEN 1 ELSE Artikel.PreisPer END)
+    WHERE Artikel.HKZ = @IN_HKZ AND EXISTS (SELECT 1 FROM #DurchEK d WHERE d.HKZ = Artikel.HKZ AND d.BestellNr = Artikel.BestellNr AND ISNULL(d.DurchEK, 0) <> 0)
+    DROP TABLE #DurchEK
+END
+GO
+-- Lager_EKCheck: the dealer's articles (HKZ given as a number) whose purchase price in the master
+-- (Netto per unit) differs by more than @ProzentAbweichnung percent from the average of the receipts
+-- since the last inventory, into Lager_EKCheckTMP for the workstation.
+CREATE PROCEDURE [dbo].[Lager_DurchEkCheck_Neu] @IN_HKZ int, @IN_LetzteInventur datetime, @ProzentAbweichnung float, @ProgID varchar(50)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @HKZ varchar(10) = RIGHT('0000' + CAST(@IN_HKZ AS varchar(10)), 4)
+    DELETE FROM Lager_EKCheckTMP WHERE ProgID = @ProgID
+    INSERT INTO Lager_EKCheckTMP (ProgID, Aktualisieren, HKZ, Bestellnr, Text1, Text2, EKAlt, EkNeu, VkAlt)
+    SELECT @ProgID, 0, x.HKZ, x.BestellNr, x.Text1, x.Text2, x.EKAlt, x.EkNeu, x.VKListe
+    FROM (SELECT a.HKZ, a.BestellNr, a.Text1, a.Text2, a.VKListe,
+                 ISNULL(a.Netto, 0) / (CASE WHEN ISNULL(a.PreisPer, 0) = 0 THEN 1 ELSE a.PreisPer END) AS EKAlt,
+                 (SELECT SUM(b.Zugang * b.EK_PREIS) / SUM(b.Zugang) FROM LagerBewegungsDaten b INNER JOIN LagerKopf k ON b.LagerArtikelIdent = k.LagerArtikelIdent
+                  WHERE k.HKZ = a.HKZ AND k.BestellNr = a.BestellNr AND b.Zugang > 0 AND b.Eingangsdatum >= @IN_LetzteInventur) AS EkNeu
+          FROM Artikel a WHERE (a.HKZ = @HKZ OR a.HKZ = CAST(@IN_HKZ AS varchar(10))) AND ISNULL(a.Gelöscht, 0) = 0) x
+    WHERE x.EkNeu IS NOT NULL AND ABS(x.EkNeu - x.EKAlt) > ABS(x.EKAlt) * ISNULL(@ProzentAbweichnung, 0) / 100
+END
+GO
+-- Lager_VKCheck: the dealer's articles whose list price differs by more than @ProzentAbweichnung
+-- percent from the one the markup bands (Artikel_Kalkulation_VKListe) give, into Lager_EKCheckTMP.
+CREATE PROCEDURE [dbo].[Lager_VkCheck_Neu] @IN_HKZ int, @ProzentAbweichnung float, @ProgID varchar(50)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @HKZ varchar(10) = RIGHT('0000' + CAST(@IN_HKZ AS varchar(10)), 4)
+    DELETE FROM Lager_EKCheckTMP WHERE ProgID = @ProgID
+    INSERT INTO Lager_EKCheckTMP (ProgID, Aktualisieren, HKZ, Bestellnr, Text1, Text2, EKAlt, VkAlt, VKNeu)
+    SELECT @ProgID, 0, x.HKZ, x.BestellNr, x.Text1, x.Text2, x.EK, x.VkAlt, x.VKNeu
+    FROM (SELECT a.HKZ, a.BestellNr, a.Text1, a.Text2, ISNULL(a.EK, 0) AS EK, ISNULL(a.VKListe, 0) AS VkAlt,
+                 (SELECT TOP 1 ISNULL(a.EK, 0) * (1 + ISNULL(v.Aufschlag, 0) / 100) FROM Artikel_Kalkulation_VKListe v
+                  WHERE v.PreisArt = 1 AND ISNULL(a.EK, 0) >= ISNULL(v.Von, 0) AND (ISNULL(v.Bis, 0) = 0 OR ISNULL(a.EK, 0) <= v.Bis) ORDER BY v.Von DESC) AS VKNeu
+          FROM Artikel a WHERE (a.HKZ = @HKZ OR a.HKZ = CAST(@IN_HKZ AS varchar(10))) AND ISNULL(a.Gelöscht, 0) = 0) x
+    WHERE x.VKNeu IS NOT NULL AND ABS(x.VKNeu - x.VkAlt) > ABS(x.VkAlt) * ISNULL(@ProzentAbweichnung, 0) / 100
+END
+GO
+-- The fixed list price from the markup bands for one article (@IN_BestellNr) or all of a dealer
+-- (''); with @IN_NeuenPreisSchreiben it is written (VKListe, VKListeFest). @OUT_VkListe: the one article's price.
+CREATE PROCEDURE [dbo].[Lager_VK_PreiseNeuKalkulieren] @IN_HKZ varchar(4), @IN_BestellNr varchar(30), @IN_NeuenPreisSchreiben bit, @OUT_VkListe float OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    CREATE TABLE #VK (Nummer int, VK float)
+    INSERT INTO #VK (Nummer, VK)
+    SELECT x.Nummer, x.VK FROM (SELECT a.Nummer,
+           (SELECT TOP 1 ISNULL(a.EK, 0) * (1 + ISNULL(v.Aufschlag, 0) / 100) FROM Artikel_Kalkulation_VKListe v
+            WHERE v.PreisArt = 1 AND ISNULL(a.EK, 0) >= ISNULL(v.Von, 0) AND (ISNULL(v.Bis, 0) = 0 OR ISNULL(a.EK, 0) <= v.Bis) ORDER BY v.Von DESC) AS VK
+        FROM Artikel a WHERE a.HKZ = @IN_HKZ AND (ISNULL(@IN_BestellNr, '') = '' OR a.BestellNr = @IN_BestellNr) AND ISNULL(a.Gelöscht, 0) = 0) x
+    WHERE x.VK IS NOT NULL
+    SELECT @OUT_VkListe = ISNULL(MAX(VK), 0) FROM #VK
+    IF ISNULL(@IN_BestellNr, '') = '' SET @OUT_VkListe = 0
+    IF @IN_NeuenPreisSchreiben = 1
+        UPDATE Artikel SET VKListe = (SELECT v.VK FROM #VK v WHERE v.Nummer = Artikel.Nummer), VKListeFest = 1, PreisAenderungsDatum = GETDATE()
+        WHERE Nummer IN (SELECT Nummer FROM #VK)
+    DROP TABLE #VK
+END
+GO
+-- 055 project search (frmProjektauftragSuchen, the search on several threads): the part searches
+-- NETAuftrag_ProjektKopfdatenSuchen (order head) and NETAuftrag_ProjektAdressdatenSuchen (the
+-- order's addresses) put their hits, one row per order and word of the search term, into
+-- TMPAuftragSucheTeil; NETAuftrag_EndeProjektSuche takes the orders in which every word was
+-- found into TMPAuftragSucheErgebnis, with the bits of the fields that held a word (the bit
+-- positions are the Tags of the form's field tree).
+IF OBJECT_ID(N'dbo.TMPAuftragSucheTeil') IS NULL CREATE TABLE [dbo].[TMPAuftragSucheTeil] (
+    [ProgID] VARCHAR(20) NOT NULL,
+    [Teil] CHAR(1) NOT NULL,
+    [AuftragNr] VARCHAR(10) NOT NULL,
+    [WortNr] INT NOT NULL,
+    [Adresse1Felder] INT NOT NULL DEFAULT 0,
+    [Adresse2Felder] INT NOT NULL DEFAULT 0,
+    [Adresse3Felder] INT NOT NULL DEFAULT 0,
+    [Adresse4Felder] INT NOT NULL DEFAULT 0,
+    [AuftragFelder] INT NOT NULL DEFAULT 0
+);
+GO
+-- The result list of the search shows the trade (Gewerk) of each order.
+ALTER TABLE TMPAuftragSucheErgebnis ADD [Gewerk] NVARCHAR(MAX) NULL
+GO
+-- Clears what a search of this program instance left behind in the part hits.
+CREATE PROCEDURE [dbo].[NETAuftrag_InitProjektSuche] @ProgID varchar(50)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM TMPAuftragSucheTeil WHERE ProgID = @ProgID
+END
+GO
+-- The orders dated @VonDatum..@BisDatum (undated ones always) of order status @AuftragStatus (-1
+-- any, 1000 the invoices) and of a processing status in the list "1;4;" (empty: any), holding
+-- the article @EnthältHKZ/@EnthältBestellNr if given, whose head fields hold a word of
+-- @Suchbegriff (words split at blanks, * as wildcard; an empty term or @InitResults takes all).
+-- Bits: 1 number (and 22), 2 description, 3 clerk, 4 salesman, 5 site manager, 7 quotation no.,
+-- 8 invoice no., 9 remark, 10 trade, 12 order status, 13 processing status.
+CREATE PROCEDURE [dbo].[NETAuftrag_ProjektKopfdatenSuchen] @ProgID varchar(20), @Suchbegriff varchar(2000), @ListeBearbeitungsStatus varchar(2000),
+    @AuftragStatus int, @EnthältHKZ varchar(10), @EnthältBestellNr varchar(20), @InitResults bit, @InitGrunddatenZwischentabelle bit,
+    @VonDatum datetime, @BisDatum datetime
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF @InitGrunddatenZwischentabelle = 1 DELETE FROM TMPAuftragSucheTeil WHERE ProgID = @ProgID AND Teil = 'K'
+    DECLARE @Rest varchar(2000) = LTRIM(RTRIM(REPLACE(ISNULL(@Suchbegriff, ''), '*', '%'))), @Wort varchar(2000), @M varchar(2002), @Nr int = 0, @p int
+    IF @InitResults = 1 SET @Rest = ''
+    WHILE @Nr = 0 OR @Rest <> ''
+    BEGIN
+        SET @p = CHARINDEX(' ', @Rest)
+        IF @p = 0 BEGIN SET @Wort = @Rest SET @Rest = '' END
+        ELSE BEGIN SET @Wort = LEFT(@Rest, @p - 1) SET @Rest = LTRIM(SUBSTRING(@Rest, @p + 1, 2000)) END
+        SET @Nr = @Nr + 1
+        SET @M = '%' + @Wort + '%'
+        INSERT INTO TMPAuftragSucheTeil (ProgID, Teil, AuftragNr, WortNr, AuftragFelder)
+        SELECT @ProgID, 'K', s.AuftragNr, @Nr, s.F FROM (
+            SELECT a.AuftragNr,
+                CASE WHEN a.AuftragNr LIKE @M THEN 2097153 ELSE 0 END + CASE WHEN a.PROBEZ LIKE @M THEN 2 ELSE 0 END
+                + CASE WHEN a.Sachbearbeiter LIKE @M THEN 4 ELSE 0 END + CASE WHEN a.[Verkäufer] LIKE @M THEN 8 ELSE 0 END
+                + CASE WHEN a.Bauleiter LIKE @M THEN 16 ELSE 0 END + CASE WHEN a.AngebotNr LIKE @M THEN 64 ELSE 0 END
+                + CASE WHEN a.RechnungNr LIKE @M THEN 128 ELSE 0 END + CASE WHEN a.Bemerkung LIKE @M THEN 256 ELSE 0 END
+                + CASE WHEN a.Gewerk LIKE @M THEN 512 ELSE 0 END + CASE WHEN st.StatusText LIKE @M THEN 2048 ELSE 0 END
+                + CASE WHEN b.Bezeichnung LIKE @M THEN 4096 ELSE 0 END AS F
+            FROM Auftrag a LEFT JOIN Auftrag_Status st ON st.StatusNr = a.Status
+                LEFT JOIN Auftrag_BearbeitungsStatus b ON b.BearbeitungsStatus = a.BearbeitungsStatus
+            WHERE (a.Datum IS NULL OR (a.Datum >= @VonDatum AND a.Datum <= @BisDatum))
+                AND (@AuftragStatus = -1 OR a.Status = @AuftragStatus OR (@AuftragStatus = 1000 AND a.Status IN (60, 70)))
+                AND (ISNULL(@ListeBearbeitungsStatus, '') = '' OR ';' + @ListeBearbeitungsStatus LIKE '%;' + CAST(ISNULL(a.BearbeitungsStatus, -999) AS varchar(10)) + ';%')
+                AND (ISNULL(@EnthältHKZ, '') = '' OR EXISTS (SELECT 1 FROM Auftrag_Positionen p WHERE p.AuftragNr = a.AuftragNr AND p.HKZ = @EnthältHKZ
+                    AND (ISNULL(@EnthältBestellNr, '') = '' OR p.BestellNummer = @EnthältBestellNr)))) s
+        WHERE s.F <> 0 AND NOT EXISTS (SELECT 1 FROM TMPAuftragSucheTeil t WHERE t.ProgID = @ProgID AND t.Teil = 'K' AND t.AuftragNr = s.AuftragNr AND t.WortNr = @Nr)
+    END
+END
+GO
+-- As the head search, over the order's addresses (Auftrag_Adr of order status 0: customer group
+-- 21 = Adresse1, builder 1 = Adresse2, project 2 = Adresse3, postal address 22 = Adresse4).
+-- Bits: 1 search name, 2 for the attention of, 3 salutation, 4 name 1, 5 name 2, 6 phone, 7 fax,
+-- 8 street, 9 postcode, 10 town, 11 address number, 12 e-mail, 13 mobile.
+CREATE PROCEDURE [dbo].[NETAuftrag_ProjektAdressdatenSuchen] @ProgID varchar(20), @Suchbegriff varchar(2000), @ListeBearbeitungsStatus varchar(2000),
+    @AuftragStatus int, @EnthältHKZ varchar(10), @EnthältBestellNr varchar(20), @InitResults bit, @InitErgebnistabelle bit,
+    @VonDatum datetime, @BisDatum datetime
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF @InitErgebnistabelle = 1 DELETE FROM TMPAuftragSucheTeil WHERE ProgID = @ProgID AND Teil = 'A'
+    DECLARE @Rest varchar(2000) = LTRIM(RTRIM(REPLACE(ISNULL(@Suchbegriff, ''), '*', '%'))), @Wort varchar(2000), @M varchar(2002), @Nr int = 0, @p int
+    IF @InitResults = 1 SET @Rest = ''
+    WHILE @Nr = 0 OR @Rest <> ''
+    BEGIN
+        SET @p = CHARINDEX(' ', @Rest)
+        IF @p = 0 BEGIN SET @Wort = @Rest SET @Rest = '' END
+        ELSE BEGIN SET @Wort = LEFT(@Rest, @p - 1) SET @Rest = LTRIM(SUBSTRING(@Rest, @p + 1, 2000)) END
+        SET @Nr = @Nr + 1
+        SET @M = '%' + @Wort + '%'
+        INSERT INTO TMPAuftragSucheTeil (ProgID, Teil, AuftragNr, WortNr, Adresse1Felder, Adresse2Felder, Adresse3Felder, Adresse4Felder)
+        SELECT @ProgID, 'A', x.AuftragNr, @Nr, MAX(CASE WHEN x.Gruppe = 21 THEN x.F ELSE 0 END), MAX(CASE WHEN x.Gruppe = 1 THEN x.F ELSE 0 END),
+            MAX(CASE WHEN x.Gruppe = 2 THEN x.F ELSE 0 END), MAX(CASE WHEN x.Gruppe = 22 THEN x.F ELSE 0 END)
+        FROM (
+            SELECT ad.AuftragNr, ad.Gruppe,
+                CASE WHEN ad.SuchName LIKE @M THEN 1 ELSE 0 END + CASE WHEN ad.[zuHänden] LIKE @M THEN 2 ELSE 0 END
+                + CASE WHEN ad.Anrede LIKE @M THEN 4 ELSE 0 END + CASE WHEN ad.Name1 LIKE @M THEN 8 ELSE 0 END
+                + CASE WHEN ad.Name2 LIKE @M THEN 16 ELSE 0 END + CASE WHEN ad.Telefon LIKE @M THEN 32 ELSE 0 END
+                + CASE WHEN ad.Fax LIKE @M THEN 64 ELSE 0 END + CASE WHEN ad.[Straße] LIKE @M THEN 128 ELSE 0 END
+                + CASE WHEN ad.PLZ LIKE @M THEN 256 ELSE 0 END + CASE WHEN ad.Ort LIKE @M THEN 512 ELSE 0 END
+                + CASE WHEN CAST(ad.AdrNummer AS varchar(20)) LIKE @M THEN 1024 ELSE 0 END + CASE WHEN ad.eMail LIKE @M THEN 2048 ELSE 0 END
+                + CASE WHEN ad.Handy LIKE @M THEN 4096 ELSE 0 END AS F
+            FROM Auftrag_Adr ad INNER JOIN Auftrag a ON a.AuftragNr = ad.AuftragNr
+            WHERE ad.AuftragStatus = 0 AND ad.Gruppe IN (21, 1, 2, 22)
+                AND (a.Datum IS NULL OR (a.Datum >= @VonDatum AND a.Datum <= @BisDatum))
+                AND (@AuftragStatus = -1 OR a.Status = @AuftragStatus OR (@AuftragStatus = 1000 AND a.Status IN (60, 70)))
+                AND (ISNULL(@ListeBearbeitungsStatus, '') = '' OR ';' + @ListeBearbeitungsStatus LIKE '%;' + CAST(ISNULL(a.BearbeitungsStatus, -999) AS varchar(10)) + ';%')
+                AND (ISNULL(@EnthältHKZ, '') = '' OR EXISTS (SELECT 1 FROM Auftrag_Positionen p WHERE p.AuftragNr = a.AuftragNr AND p.HKZ = @EnthältHKZ
+                    AND (ISNULL(@EnthältBestellNr, '') = '' OR p.BestellNummer = @EnthältBestellNr)))) x
+        WHERE NOT EXISTS (SELECT 1 FROM TMPAuftragSucheTeil t WHERE t.ProgID = @ProgID AND t.Teil = 'A' AND t.AuftragNr = x.AuftragNr AND t.WortNr = @Nr)
+        GROUP BY x.AuftragNr
+        HAVING MAX(x.F) <> 0
+    END
+END
+GO
+-- Ends a search step: the orders of the part hits in which every word of @Suchbegriff was found
+-- (in the head or an address) go into TMPAuftragSucheErgebnis with their list fields, the field
+-- bits of all hits are ORed in, and the part hits are cleared for the next step.
+CREATE PROCEDURE [dbo].[NETAuftrag_EndeProjektSuche] @ProgID varchar(4000), @Suchbegriff varchar(4000)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Rest varchar(4000) = LTRIM(RTRIM(ISNULL(@Suchbegriff, ''))), @Anzahl int = 0, @p int, @i int = 1
+    WHILE @Rest <> ''
+    BEGIN
+        SET @p = CHARINDEX(' ', @Rest)
+        IF @p = 0 SET @Rest = '' ELSE SET @Rest = LTRIM(SUBSTRING(@Rest, @p + 1, 4000))
+        SET @Anzahl = @Anzahl + 1
+    END
+    INSERT INTO TMPAuftragSucheErgebnis (ProgID, Herkunft, AuftragNr, Datum, AuftragStatus, StatusText, Bezeichnung, Gewerk,
+        SuchnameAdr1, SuchnameAdr2, SuchnameAdr3, SuchnameAdr4, AngebotNr, RechnungNr, ABRechnungNr, Sachbearbeiter, Bauleiter, [Verkäufer],
+        DruckDatumAngebot, DruckDatumAuftrag, DruckDatumRechnung, DruckDatumABRechnung,
+        Adresse1Felder, Adresse2Felder, Adresse3Felder, Adresse4Felder, AuftragFelder, DatumFelder, BearbeitungsStatus, SuchbegriffeGefunden)
+    SELECT @ProgID, 'P', a.AuftragNr, a.Datum, a.Status, st.StatusText, a.PROBEZ, a.Gewerk,
+        (SELECT MAX(ad.SuchName) FROM Auftrag_Adr ad WHERE ad.AuftragNr = a.AuftragNr AND ad.AuftragStatus = 0 AND ad.Gruppe = 21),
+        (SELECT MAX(ad.SuchName) FROM Auftrag_Adr ad WHERE ad.AuftragNr = a.AuftragNr AND ad.AuftragStatus = 0 AND ad.Gruppe = 1),
+        (SELECT MAX(ad.SuchName) FROM Auftrag_Adr ad WHERE ad.AuftragNr = a.AuftragNr AND ad.AuftragStatus = 0 AND ad.Gruppe = 2),
+        (SELECT MAX(ad.SuchName) FROM Auftrag_Adr ad WHERE ad.AuftragNr = a.AuftragNr AND ad.AuftragStatus = 0 AND ad.Gruppe = 22),
+        a.AngebotNr, a.RechnungNr, (SELECT MAX(r.RechnungNr) FROM Auftrag_Rechnungen r WHERE r.Rechnung_AuftragNr = a.AuftragNr),
+        a.Sachbearbeiter, a.Bauleiter, a.[Verkäufer],
+        (SELECT MAX(d.DruckDatum) FROM Auftrag_Druckdatum d WHERE d.AuftragNr = a.AuftragNr AND d.Status = 20),
+        (SELECT MAX(d.DruckDatum) FROM Auftrag_Druckdatum d WHERE d.AuftragNr = a.AuftragNr AND d.Status = 40),
+        (SELECT MAX(d.DruckDatum) FROM Auftrag_Druckdatum d WHERE d.AuftragNr = a.AuftragNr AND d.Status = 70),
+        (SELECT MAX(d.DruckDatum) FROM Auftrag_Druckdatum d WHERE d.AuftragNr = a.AuftragNr AND d.Status = 60),
+        0, 0, 0, 0, 0, 0, a.BearbeitungsStatus, t.Anzahl
+    FROM (SELECT AuftragNr, COUNT(DISTINCT WortNr) AS Anzahl FROM TMPAuftragSucheTeil WHERE ProgID = @ProgID GROUP BY AuftragNr) t
+        INNER JOIN Auftrag a ON a.AuftragNr = t.AuftragNr LEFT JOIN Auftrag_Status st ON st.StatusNr = a.Status
+    WHERE t.Anzahl >= @Anzahl
+        AND NOT EXISTS (SELECT 1 FROM TMPAuftragSucheErgebnis e WHERE e.ProgID = @ProgID AND e.Herkunft = 'P' AND e.AuftragNr = a.AuftragNr)
+    IF @Anzahl = 0 SET @Anzahl = 1
+    WHILE @i <= @Anzahl
+    BEGIN
+        UPDATE TMPAuftragSucheErgebnis SET
+            Adresse1Felder = Adresse1Felder | ISNULL((SELECT t.Adresse1Felder FROM TMPAuftragSucheTeil t WHERE t.ProgID = @ProgID AND t.Teil = 'A' AND t.WortNr = @i AND t.AuftragNr = TMPAuftragSucheErgebnis.AuftragNr), 0),
+            Adresse2Felder = Adresse2Felder | ISNULL((SELECT t.Adresse2Felder FROM TMPAuftragSucheTeil t WHERE t.ProgID = @ProgID AND t.Teil = 'A' AND t.WortNr = @i AND t.AuftragNr = TMPAuftragSucheErgebnis.AuftragNr), 0),
+            Adresse3Felder = Adresse3Felder | ISNULL((SELECT t.Adresse3Felder FROM TMPAuftragSucheTeil t WHERE t.ProgID = @ProgID AND t.Teil = 'A' AND t.WortNr = @i AND t.AuftragNr = TMPAuftragSucheErgebnis.AuftragNr), 0),
+            Adresse4Felder = Adresse4Felder | ISNULL((SELECT t.Adresse4Felder FROM TMPAuftragSucheTeil t WHERE t.ProgID = @ProgID AND t.Teil = 'A' AND t.WortNr = @i AND t.AuftragNr = TMPAuftragSucheErgebnis.AuftragNr), 0),
+            AuftragFelder = AuftragFelder | ISNULL((SELECT t.AuftragFelder FROM TMPAuftragSucheTeil t WHERE t.ProgID = @ProgID AND t.Teil = 'K' AND t.WortNr = @i AND t.AuftragNr = TMPAuftragSucheErgebnis.AuftragNr), 0)
+        WHERE ProgID = @ProgID AND Herkunft = 'P'
+        SET @i = @i + 1
+    END
+    DELETE FROM TMPAuftragSucheTeil WHERE ProgID = @ProgID
+END
+GO
+-- 023 Regie lines (Positionsdaten.LaufendeNummerBesetzen, before a line of the order is put in):
+-- the next running number and counter (Zähler) of the order, and the next position number
+-- ("001", "002", ...; 1000 and above unpadded) if @IN_PosNrBesetzen, else empty.
+CREATE PROCEDURE [dbo].[Regie_LaufendeNummerBesetzen] @IN_KopfNummer varchar(10), @IN_PosNrBesetzen bit,
+    @Out_LaufendeNummer int OUTPUT, @Out_PositionsNummer nvarchar(15) OUTPUT, @Out_Zähler int OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Pos int
+    SELECT @Out_LaufendeNummer = ISNULL(MAX(LaufendeNummer), 0) + 1, @Out_Zähler = ISNULL(MAX([Zähler]), 0) + 1,
+        @Pos = ISNULL(MAX(TRY_CAST(PositionsNummer AS int)), 0) + 1
+    FROM KleinteilElemente WHERE KopfNummer = @IN_KopfNummer
+    SET @Out_PositionsNummer = CASE WHEN ISNULL(@IN_PosNrBesetzen, 0) = 0 THEN N''
+        WHEN @Pos < 1000 THEN RIGHT(N'00' + CAST(@Pos AS nvarchar(15)), 3) ELSE CAST(@Pos AS nvarchar(15)) END
+END
+GO
+-- 023 Positionsdaten.Verschieben: moves the lines of the order from running number @IN_AbLfdnr on
+-- by @IN_AnzahlZeilen, so that many lines can go in before them (two steps keep the key unique).
+CREATE PROCEDURE [dbo].[Regie_VerschiebenAbLfdNr] @IN_KopfNummer varchar(10), @IN_AbLfdnr int, @IN_AnzahlZeilen int
+AS
+BEGIN
+    SET NOCOUNT ON
+    UPDATE KleinteilElemente SET LaufendeNummer = -(LaufendeNummer + @IN_AnzahlZeilen)
+    WHERE KopfNummer = @IN_KopfNummer AND LaufendeNummer >= @IN_AbLfdnr
+    UPDATE KleinteilElemente SET LaufendeNummer = -LaufendeNummer
+    WHERE KopfNummer = @IN_KopfNummer AND LaufendeNummer < 0
+END
+GO
+-- 023 Berechnungen.VorgangSummeBerechnen (order totals, surcharge and discount lines): the sum of
+-- the lines of the order with a counter (Zähler) from @IN_VonPos to @IN_BisPos, the line being
+-- worked on (@IN_AktuelleLaufendeNummer) left out; a line is quantity x price (Vk1 if
+-- @IN_VKwaehlen = 1, else Vk2) x (100 + discount) / 100 (a discount is stored negative). Labour
+-- are the "LP" lines, material all but labour and surcharges ("ZU", "ZS"); @Out_TextPos names the
+-- positions of the range ("Pos. 001 - 004").
+CREATE PROCEDURE [dbo].[Regie_ZuschlägeBerechnen] @IN_KopfNummer varchar(10), @IN_VonPos int, @IN_BisPos int, @IN_VKwaehlen int,
+    @IN_AktuelleLaufendeNummer int, @IN_PaketEinzelPreis float,
+    @Out_TextPos nvarchar(40) OUTPUT, @Out_Meldung nvarchar(200) OUTPUT, @Out_Result float OUTPUT, @Out_Material float OUTPUT, @Out_Lohn float OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @VonNr nvarchar(15), @BisNr nvarchar(15)
+    SELECT @Out_Result = ISNULL(SUM(w.Wert), 0),
+        @Out_Lohn = ISNULL(SUM(CASE WHEN w.Kennziffer = 'LP' THEN w.Wert ELSE 0 END), 0),
+        @Out_Material = ISNULL(SUM(CASE WHEN ISNULL(w.Kennziffer, '') IN ('LP', 'ZU', 'ZS') THEN 0 ELSE w.Wert END), 0),
+        @VonNr = MIN(w.PositionsNummer), @BisNr = MAX(w.PositionsNummer)
+    FROM (SELECT e.Kennziffer, e.PositionsNummer,
+            ISNULL(e.Stueck, 0) * ISNULL(CASE WHEN @IN_VKwaehlen = 1 THEN e.Vk1 ELSE e.Vk2 END, 0) * (100 + ISNULL(e.Rabatt, 0)) / 100 AS Wert
+        FROM KleinteilElemente e
+        WHERE e.KopfNummer = @IN_KopfNummer AND e.[Zähler] BETWEEN @IN_VonPos AND @IN_BisPos
+            AND e.LaufendeNummer <> ISNULL(@IN_AktuelleLaufendeNummer, 0)) w
+    SET @Out_TextPos = LEFT(N'Pos. ' + ISNULL(@VonNr, N'') + CASE WHEN @BisNr <> @VonNr THEN N' - ' + @BisNr ELSE N'' END, 40)
+    SET @Out_Meldung = CASE WHEN @IN_VonPos > @IN_BisPos THEN N'Die Von-Position liegt hinter der Bis-Position.' ELSE N'' END
+END
+GO
+-- Regie order totals and gross profit (014 KDRegieProviderBasis.GetVorgangGesamt, customer
+-- service and customer information; 023 AllgemeineFunktionen.SummenEinesVorgangsBerechnen): the
+-- lines valued as in Regie_ZuschlägeBerechnen, purchase values quantity x Ek; each surcharge line
+-- ("ZU", "ZS") is shared out on labour and material in the ratio of its range; the gross profit is
+-- the total less the purchase values, per hour of the labour lines (a unit "Min..." counts 1/60).
+CREATE PROCEDURE [dbo].[Regie_Rohertrag] @IN_KopfNummer varchar(10), @IN_VKwaehlen int,
+    @Out_Gesamt float OUTPUT, @Out_Lohn_Verkauf float OUTPUT, @Out_Lohn_Einkauf float OUTPUT, @Out_Material_Verkauf float OUTPUT,
+    @Out_Material_Einkauf float OUTPUT, @Out_Zuschlag_Verkauf float OUTPUT, @Out_Lohn_Zuschlag float OUTPUT, @Out_Material_Zuschlag float OUTPUT,
+    @Out_Rohertrag float OUTPUT, @Out_Rohertrag_Stunde float OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Stunden float
+    SELECT e.[Zähler], e.VonPos, e.BisPos, CASE WHEN e.Kennziffer = 'LP' THEN 'L' WHEN ISNULL(e.Kennziffer, '') IN ('ZU', 'ZS') THEN 'Z' ELSE 'M' END AS Art,
+        ISNULL(e.Stueck, 0) * ISNULL(CASE WHEN @IN_VKwaehlen = 1 THEN e.Vk1 ELSE e.Vk2 END, 0) * (100 + ISNULL(e.Rabatt, 0)) / 100 AS Verkauf,
+        ISNULL(e.Stueck, 0) * ISNULL(e.Ek, 0) AS Einkauf,
+        CASE WHEN e.Kennziffer = 'LP' THEN CASE WHEN e.MengenEinheit LIKE 'Min%' THEN ISNULL(e.Stueck, 0) / 60 ELSE ISNULL(e.Stueck, 0) END ELSE 0 END AS Stunden
+    INTO #RegieWerte FROM KleinteilElemente e WHERE e.KopfNummer = @IN_KopfNummer
+    SELECT @Out_Gesamt = ISNULL(SUM(Verkauf), 0),
+        @Out_Lohn_Verkauf = ISNULL(SUM(CASE WHEN Art = 'L' THEN Verkauf ELSE 0 END), 0),
+        @Out_Lohn_Einkauf = ISNULL(SUM(CASE WHEN Art = 'L' THEN Einkauf ELSE 0 END), 0),
+        @Out_Material_Verkauf = ISNULL(SUM(CASE WHEN Art = 'M' THEN Verkauf ELSE 0 END), 0),
+        @Out_Material_Einkauf = ISNULL(SUM(CASE WHEN Art = 'M' THEN Einkauf ELSE 0 END), 0),
+        @Out_Zuschlag_Verkauf = ISNULL(SUM(CASE WHEN Art = 'Z' THEN Verkauf ELSE 0 END), 0),
+        @Stunden = ISNULL(SUM(Stunden), 0)
+    FROM #RegieWerte
+    SELECT @Out_Lohn_Zuschlag = ISNULL(SUM(CASE WHEN s.L + s.M <> 0 THEN s.Verkauf * s.L / (s.L + s.M) ELSE 0 END), 0)
+    FROM (SELECT z.Verkauf,
+            ISNULL((SELECT SUM(w.Verkauf) FROM #RegieWerte w WHERE w.Art = 'L' AND w.[Zähler] BETWEEN z.VonPos AND z.BisPos), 0) AS L,
+            ISNULL((SELECT SUM(w.Verkauf) FROM #RegieWerte w WHERE w.Art = 'M' AND w.[Zähler] BETWEEN z.VonPos AND z.BisPos), 0) AS M
+        FROM #RegieWerte z WHERE z.Art = 'Z') s
+    SET @Out_Material_Zuschlag = @Out_Zuschlag_Verkauf - @Out_Lohn_Zuschlag
+    SET @Out_Rohertrag = @Out_Gesamt - @Out_Lohn_Einkauf - @Out_Material_Einkauf
+    SET @Out_Rohertrag_Stunde = CASE WHEN @Stunden <> 0 THEN @Out_Rohertrag / @Stunden ELSE 0 END
+    DROP TABLE #RegieWerte
+END
+GO
+-- Measured values of the customer service (014 KDMesswerteProvider, 006 measurement screens): one
+-- row per measurement below a measurement node (KD_Baum type 3) of a plant.
+IF OBJECT_ID(N'dbo.KD_Meßwerte') IS NULL CREATE TABLE [dbo].[KD_Meßwerte] (
+    [MeßwerteID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [BaumID] INT NOT NULL, [Datum] DATETIME NULL, [Brennstoff] TINYINT NULL,
+    [Abgastemperatur] FLOAT NULL, [Raumtemperatur] FLOAT NULL, [Kohlendioxyd] FLOAT NULL, [Sauerstoff] FLOAT NULL, [Rußzahl] TINYINT NULL,
+    [Kohlenmonoxyd] FLOAT NULL, [Stickstoffmonoxyd] FLOAT NULL, [Abgasverlust] FLOAT NULL, [Wirkungsgrad] FLOAT NULL, [Bemerkung] NVARCHAR(MAX) NULL,
+    [Feld13] DECIMAL(18, 4) NULL, [Feld14] DECIMAL(18, 4) NULL, [Feld15] DECIMAL(18, 4) NULL, [Feld16] DECIMAL(18, 4) NULL,
+    [Feld17] DECIMAL(18, 4) NULL, [Feld18] DECIMAL(18, 4) NULL, [Feld19] DECIMAL(18, 4) NULL, [Feld20] DECIMAL(18, 4) NULL,
+    [Feld21] DECIMAL(18, 4) NULL, [Feld22] DECIMAL(18, 4) NULL, [Feld23] DECIMAL(18, 4) NULL, [Feld24] DECIMAL(18, 4) NULL)
+GO
+-- 092 print engine (clsBaseLLDatenProvider, the functions Ausstattung/AusstattungVonBis): field
+-- @FeldNr (0 the description, n the column Feldn) of line @Zeile of the equipment of plant
+-- @AusstattungsNr, which stands in the table of the plant's macro (KD_Ausstattung007 for macro 7);
+-- empty if there is none or the macro has no such column.
+CREATE PROCEDURE [dbo].[KD_GetAusstattungsFeld] @AusstattungsNr int, @Zeile int, @FeldNr int, @Feld nvarchar(max) OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Makro int = (SELECT MakroID FROM KD_Anlagen WHERE AnlageID = @AusstattungsNr), @Tab nvarchar(128), @sql nvarchar(max), @Wert nvarchar(max)
+    SET @Feld = N''
+    IF @Makro IS NULL RETURN
+    SET @Tab = N'KD_Ausstattung' + CASE WHEN @Makro < 1000 THEN RIGHT(N'00' + CAST(@Makro AS nvarchar(10)), 3) ELSE CAST(@Makro AS nvarchar(10)) END
+    IF OBJECT_ID(@Tab) IS NULL OR (@FeldNr <> 0 AND NOT EXISTS (SELECT 1 FROM KD_MakrosSpalten WHERE MakroID = @Makro AND SpaltenNr = @FeldNr)) RETURN
+    SET @sql = N'SELECT @F = CAST([' + CASE WHEN @FeldNr = 0 THEN N'Bezeichnung' ELSE N'Feld' + CAST(@FeldNr AS nvarchar(10)) END
+        + N'] AS nvarchar(max)) FROM [' + @Tab + N'] WHERE AnlageID = @A AND ZeilenNr = @Z'
+    EXEC sp_executesql @sql, N'@A int, @Z int, @F nvarchar(max) OUTPUT', @A = @AusstattungsNr, @Z = @Zeile, @F = @Wert OUTPUT
+    SET @Feld = ISNULL(@Wert, N'')
+END
+GO
+-- 092 print engine (function Messwert): the column @FeldName of the latest measurement of the
+-- plant node @ParentID (its measurement nodes, or the node itself); empty if there is none.
+CREATE PROCEDURE [dbo].[KD_GetMesswertFeld] @ParentID int, @FeldName nvarchar(max), @Feld nvarchar(max) OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @sql nvarchar(max), @Wert nvarchar(max)
+    SET @sql = N'SELECT TOP 1 @F = CAST([' + REPLACE(@FeldName, N']', N']]') + N'] AS nvarchar(max)) FROM KD_Meßwerte WHERE BaumID = @P'
+        + N' OR BaumID IN (SELECT BaumID FROM KD_Baum WHERE ParentID = @P AND Typ = 3) ORDER BY Datum DESC, MeßwerteID DESC'
+    EXEC sp_executesql @sql, N'@P int, @F nvarchar(max) OUTPUT', @P = @ParentID, @F = @Wert OUTPUT
+    SET @Feld = ISNULL(@Wert, N'')
+END
+GO
+-- 092 print engine (function VertragZuAusstattung): the contracts below plant @AusstattungsNr.
+CREATE PROCEDURE [dbo].[KD_GetVertragsFelder] @AusstattungsNr int
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT kv.* FROM KD_Anlagen ka INNER JOIN KD_Baum kba ON kba.ObjektID = ka.AnlageID AND kba.Typ = 2
+        INNER JOIN KD_Baum kbv ON kbv.ParentID = kba.BaumID AND kbv.Typ = 5 INNER JOIN KD_Vertraege kv ON kv.VertragsID = kbv.ObjektID
+    WHERE ka.AnlageID = @AusstattungsNr
+    ORDER BY kv.VertragsID
+END
+GO
+-- 092 print texts (frmEingabeDruckStandardTextBez, evrovanDruckStandardTexte): a text set is the
+-- rows "DRK_<ID>_<LKZ>" of Auftrag_StandardTexte_Details and its name in Auftrag_StandardTexte.
+-- Copy: set @QuellLKZ becomes (or replaces) set @ZielLKZ named @ZielBez.
+CREATE PROCEDURE [dbo].[NETAuftragDrucken_CopyVorgabeStrings] @QuellLKZ nvarchar(5), @ZielLKZ nvarchar(5), @ZielBez nvarchar(50)
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF @QuellLKZ = @ZielLKZ RETURN
+    DELETE FROM Auftrag_StandardTexte_Details WHERE LEFT(Feldname, 4) = N'DRK_' AND RIGHT(Feldname, LEN(@ZielLKZ) + 1) = N'_' + @ZielLKZ
+    INSERT INTO Auftrag_StandardTexte_Details (Feldname, Wert)
+    SELECT LEFT(Feldname, LEN(Feldname) - LEN(@QuellLKZ)) + @ZielLKZ, Wert FROM Auftrag_StandardTexte_Details
+    WHERE LEFT(Feldname, 4) = N'DRK_' AND RIGHT(Feldname, LEN(@QuellLKZ) + 1) = N'_' + @QuellLKZ
+    IF EXISTS (SELECT 1 FROM Auftrag_StandardTexte WHERE ID = @ZielLKZ)
+        UPDATE Auftrag_StandardTexte SET Bezeichnung = @ZielBez WHERE ID = @ZielLKZ
+    ELSE
+        INSERT INTO Auftrag_StandardTexte (ID, Bezeichnung) VALUES (@ZielLKZ, @ZielBez)
+END
+GO
+-- Delete: the texts and the name of set @LKZ (the standard set SDE stays).
+CREATE PROCEDURE [dbo].[NETAuftragDrucken_DeleteVorgabeStrings] @LKZ nvarchar(5)
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF @LKZ = N'SDE' RETURN
+    DELETE FROM Auftrag_StandardTexte_Details WHERE LEFT(Feldname, 4) = N'DRK_' AND RIGHT(Feldname, LEN(@LKZ) + 1) = N'_' + @LKZ
+    DELETE FROM Auftrag_StandardTexte WHERE ID = @LKZ
+END
+GO
+
+-- 002 time recording: the tables its booking, schedule and allowance code reads and writes
+-- (columns from the part's queries), and the GPS position and work values of a mobile booking.
+IF OBJECT_ID(N'dbo.ZF_Modelle_SollMonatsArbeitszeiten') IS NULL CREATE TABLE ZF_Modelle_SollMonatsArbeitszeiten (
+    ModellID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Bezeichnung nvarchar(100) NULL,
+    StandardWochenModellID int NULL, FlexModell bit NOT NULL DEFAULT 0)
+GO
+IF OBJECT_ID(N'dbo.ZeitErf_WochenModellIntervall') IS NULL CREATE TABLE ZeitErf_WochenModellIntervall (
+    WochenModellIntervallID int IDENTITY(1,1) NOT NULL PRIMARY KEY, WochenModellID int NULL,
+    VonKW int NULL, BisKW int NULL, Jahr int NULL, ObjID int NULL, ObjTyp int NULL, Jaehrlich bit NOT NULL DEFAULT 0)
+GO
+IF OBJECT_ID(N'dbo.ZeitErf_TagesAbweichung') IS NULL CREATE TABLE ZeitErf_TagesAbweichung (
+    TagesAbweichungID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Datum datetime NULL, Beginn datetime NULL, Ende datetime NULL,
+    Pause float NULL, ObjID int NULL, ObjTyp int NULL, KategorieID int NULL, TagesID int NULL, ZeitenWerteID int NULL)
+GO
+IF OBJECT_ID(N'dbo.ZeitErf_Ausloese') IS NULL CREATE TABLE ZeitErf_Ausloese (
+    AusloeseID int IDENTITY(1,1) NOT NULL PRIMARY KEY, AusloeseNr int NULL, Bezeichnung nvarchar(100) NULL, Betrag float NULL)
+GO
+-- The allowances booked for an employee; ID is the number the booking hands back (SatzID holds it too).
+IF OBJECT_ID(N'dbo.ZF_Personal_Ausloese') IS NULL CREATE TABLE ZF_Personal_Ausloese (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, SatzID int NULL, AdrGruppe int NULL, AdrNummer int NULL, BuchungsDatum datetime NULL,
+    Art varchar(1) NULL, ProjektNr varchar(50) NULL, Kostenstelle varchar(50) NULL, AusloeseID int NULL, Ausloese float NULL,
+    Bemerkung nvarchar(max) NULL, Erfasser nvarchar(50) NULL)
+GO
+ALTER TABLE ZF_Personal_Zeiten ADD Arbeitswerte float NULL, PosLat float NULL, PosLng float NULL
+GO
+
+-- ZeitErf_ZeitenBuchen (002 ZeitErfBuchen, MobileZeiten): writes one time of an employee, a new row for
+-- @SatzID -1 or the row @SatzID, and hands back its SatzID. An allowance (@Typ 1) goes to ZF_Personal_Ausloese
+-- with the amount entered (or the allowance's own amount); leave and sickness are the cost centres of cost type 3 and 4;
+-- @Typ 2 is time off in lieu, 3 paid overtime. Without an hourly wage the employee's is taken.
+-- @NeueSatzID/@KeinErgebnis serve the crew and block bookings, which collect the numbers themselves.
+CREATE PROCEDURE [dbo].[ZeitErf_ZeitenBuchen] @RechnerID nvarchar(100) = NULL, @UserID nvarchar(50) = NULL, @SatzID int = -1, @Datum datetime,
+    @ZeitVon datetime = NULL, @ZeitBis datetime = NULL, @Mitarbeiter int, @Gruppe int = 4, @Arbeitszeit float = 0, @Lohn float = 0,
+    @Lohnart int = 0, @Pause float = 0, @Multi float = 1, @Bemerkung nvarchar(max) = NULL, @AzModell int = 0, @Art varchar(1) = NULL,
+    @ProjektNr varchar(50) = NULL, @KST varchar(50) = NULL, @UEStd float = 0, @Typ int = 0, @ÜKat int = 0, @Tage float = 0,
+    @AusloeseID int = -1, @AW float = NULL, @PosLng float = NULL, @PosLat float = NULL, @NeueSatzID int = NULL OUTPUT, @KeinErgebnis bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Tag datetime = CONVERT(datetime, CONVERT(date, @Datum))
+    IF @Typ = 1
+    BEGIN
+        DECLARE @Betrag float = @Lohn
+        IF ISNULL(@Betrag, 0) = 0 SELECT @Betrag = Betrag FROM ZeitErf_Ausloese WHERE AusloeseID = @AusloeseID
+        IF @SatzID > 0 AND EXISTS (SELECT ID FROM ZF_Personal_Ausloese WHERE ID = @SatzID)
+        BEGIN
+            UPDATE ZF_Personal_Ausloese SET AdrGruppe = @Gruppe, AdrNummer = @Mitarbeiter, BuchungsDatum = @Tag, Art = @Art, ProjektNr = @ProjektNr,
+                Kostenstelle = @KST, AusloeseID = @AusloeseID, Ausloese = @Betrag, Bemerkung = @Bemerkung, Erfasser = @UserID WHERE ID = @SatzID
+            SET @NeueSatzID = @SatzID
+        END
+        ELSE
+        BEGIN
+            INSERT INTO ZF_Personal_Ausloese (AdrGruppe, AdrNummer, BuchungsDatum, Art, ProjektNr, Kostenstelle, AusloeseID, Ausloese, Bemerkung, Erfasser)
+            VALUES (@Gruppe, @Mitarbeiter, @Tag, @Art, @ProjektNr, @KST, @AusloeseID, @Betrag, @Bemerkung, @UserID)
+            SET @NeueSatzID = SCOPE_IDENTITY()
+            UPDATE ZF_Personal_Ausloese SET SatzID = ID WHERE ID = @NeueSatzID
+        END
+    END
+    ELSE
+    BEGIN
+        DECLARE @Kostenart int = 0, @LohnEinzel float = @Lohn
+        SELECT @Kostenart = ISNULL(Kostenart, 0) FROM Kostenstellen WHERE KostenStelle = @KST
+        IF ISNULL(@LohnEinzel, 0) = 0 SELECT @LohnEinzel = LohnkostenProStunde FROM Adressen WHERE Gruppe = @Gruppe AND Nummer = @Mitarbeiter
+        IF @SatzID > 0 AND EXISTS (SELECT SatzID FROM ZF_Personal_Zeiten WHERE SatzID = @SatzID)
+        BEGIN
+            UPDATE ZF_Personal_Zeiten SET AdrGruppe = @Gruppe, AdrNummer = @Mitarbeiter, BuchungsDatum = @Tag, Art = @Art, ProjektNr = @ProjektNr,
+                Von = @ZeitVon, Bis = @ZeitBis, Pause = @Pause, Menge = @Arbeitszeit, Multi = @Multi, LohnkostenEinzel = @LohnEinzel,
+                Kostenstelle = @KST, Lohnart = CAST(@Lohnart AS varchar(50)), Bemerkung = @Bemerkung, Erfasser = @UserID,
+                Krank = CASE WHEN @Kostenart = 4 THEN 1 ELSE 0 END, Urlaub = CASE WHEN @Kostenart = 3 THEN 1 ELSE 0 END,
+                ZA = CASE WHEN @Typ = 2 THEN 1 ELSE 0 END, Überstunden = CASE WHEN ISNULL(@UEStd, 0) <> 0 THEN 1 ELSE 0 END,
+                ÜStdBezahlt = CASE WHEN @Typ = 3 THEN 1 ELSE 0 END, ÜKat = ISNULL(@ÜKat, 0), Tag = @Tage, Typ = @Typ, AusloeseID = @AusloeseID,
+                ZeitErfSonderTypen = @Typ, AZModell = @AzModell, Arbeitswerte = ISNULL(@AW, Arbeitswerte),
+                PosLat = ISNULL(@PosLat, PosLat), PosLng = ISNULL(@PosLng, PosLng)
+            WHERE SatzID = @SatzID
+            SET @NeueSatzID = @SatzID
+        END
+        ELSE
+        BEGIN
+            INSERT INTO ZF_Personal_Zeiten (AdrGruppe, AdrNummer, BuchungsDatum, Art, ProjektNr, Von, Bis, Pause, Menge, Multi, LohnkostenEinzel,
+                Kostenstelle, Lohnart, Bemerkung, Erfasser, Krank, Urlaub, ZA, Überstunden, ÜStdBezahlt, ÜKat, Tag, Typ, AusloeseID,
+                ZeitErfSonderTypen, AZModell, Arbeitswerte, PosLat, PosLng)
+            VALUES (@Gruppe, @Mitarbeiter, @Tag, @Art, @ProjektNr, @ZeitVon, @ZeitBis, @Pause, @Arbeitszeit, @Multi, @LohnEinzel,
+                @KST, CAST(@Lohnart AS varchar(50)), @Bemerkung, @UserID, CASE WHEN @Kostenart = 4 THEN 1 ELSE 0 END,
+                CASE WHEN @Kostenart = 3 THEN 1 ELSE 0 END, CASE WHEN @Typ = 2 THEN 1 ELSE 0 END,
+                CASE WHEN ISNULL(@UEStd, 0) <> 0 THEN 1 ELSE 0 END, CASE WHEN @Typ = 3 THEN 1 ELSE 0 END, ISNULL(@ÜKat, 0), @Tage, @Typ,
+                @AusloeseID, @Typ, @AzModell, @AW, @PosLat, @PosLng)
+            SET @NeueSatzID = SCOPE_IDENTITY()
+        END
+    END
+    IF @KeinErgebnis = 0 SELECT @NeueSatzID AS SatzID
+END
+GO
+-- ZeitErf_BuchenArbeitszeit: the hours alone, without start and end.
+CREATE PROCEDURE [dbo].[ZeitErf_BuchenArbeitszeit] @RechnerID nvarchar(100) = NULL, @UserID nvarchar(50) = NULL, @SatzID int = -1, @Datum datetime,
+    @Mitarbeiter int, @Gruppe int = 4, @Arbeitszeit float = 0, @Lohn float = 0, @Lohnart int = 0, @Pause float = 0, @Multi float = 1,
+    @Bemerkung nvarchar(max) = NULL, @AzModell int = 0, @Art varchar(1) = NULL, @ProjektNr varchar(50) = NULL, @KST varchar(50) = NULL,
+    @UEStd float = 0, @Typ int = 0, @ÜKat int = 0, @Tage float = 0, @AusloeseID int = -1
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC ZeitErf_ZeitenBuchen @RechnerID, @UserID, @SatzID, @Datum, NULL, NULL, @Mitarbeiter, @Gruppe, @Arbeitszeit, @Lohn, @Lohnart, @Pause,
+        @Multi, @Bemerkung, @AzModell, @Art, @ProjektNr, @KST, @UEStd, @Typ, @ÜKat, @Tage, @AusloeseID
+END
+GO
+-- ZeitErf_KolonneZeitenBuchen: the same time for every employee of the crew (Kolonnen_Zusammenstellung), each
+-- with his own model and, unless an allowance is booked, his own hourly wage; hands back their SatzIDs.
+CREATE PROCEDURE [dbo].[ZeitErf_KolonneZeitenBuchen] @RechnerID nvarchar(100) = NULL, @UserID nvarchar(50) = NULL, @SatzID int = -1, @Datum datetime,
+    @ZeitVon datetime = NULL, @ZeitBis datetime = NULL, @Kolonne int, @Gruppe int = 4, @Arbeitszeit float = 0, @Lohn float = 0, @Lohnart int = 0,
+    @Pause float = 0, @Multi float = 1, @Bemerkung nvarchar(max) = NULL, @Art varchar(1) = NULL, @ProjektNr varchar(50) = NULL,
+    @KST varchar(50) = NULL, @UEStd float = 0, @Typ int = 0, @ÜKat int = 0, @Tage float = 0, @AusloeseID int = -1
+AS
+BEGIN
+    SET NOCOUNT ON
+    CREATE TABLE #ZFKolonneSatzIDs (SatzID int)
+    DECLARE @MA int = -1, @Modell int, @Neu int, @LohnMA float = CASE WHEN @Typ = 1 THEN @Lohn ELSE 0 END
+    WHILE 1 = 1
+    BEGIN
+        SET @Neu = NULL
+        SELECT @Neu = MIN(FID_AdressNr) FROM Kolonnen_Zusammenstellung WHERE FID_KolonneID = @Kolonne AND FID_AdressGrp = @Gruppe AND FID_AdressNr > @MA
+        IF @Neu IS NULL BREAK
+        SET @MA = @Neu
+        SET @Modell = 0
+        SELECT @Modell = ModellID FROM ZF_Personal_SollArbeitszeiten WHERE AdrGruppe = @Gruppe AND AdrNummer = @MA
+        EXEC ZeitErf_ZeitenBuchen @RechnerID, @UserID, -1, @Datum, @ZeitVon, @ZeitBis, @MA, @Gruppe, @Arbeitszeit, @LohnMA, @Lohnart, @Pause,
+            @Multi, @Bemerkung, @Modell, @Art, @ProjektNr, @KST, @UEStd, @Typ, @ÜKat, @Tage, @AusloeseID, NULL, NULL, NULL, @Neu OUTPUT, 1
+        INSERT INTO #ZFKolonneSatzIDs (SatzID) VALUES (@Neu)
+    END
+    SELECT SatzID FROM #ZFKolonneSatzIDs ORDER BY SatzID
+    DROP TABLE #ZFKolonneSatzIDs
+END
+GO
+CREATE PROCEDURE [dbo].[ZeitErf_KolonneArbeitsZeitenBuchen] @RechnerID nvarchar(100) = NULL, @UserID nvarchar(50) = NULL, @SatzID int = -1, @Datum datetime,
+    @Kolonne int, @Gruppe int = 4, @Arbeitszeit float = 0, @Lohn float = 0, @Lohnart int = 0, @Pause float = 0, @Multi float = 1,
+    @Bemerkung nvarchar(max) = NULL, @Art varchar(1) = NULL, @ProjektNr varchar(50) = NULL, @KST varchar(50) = NULL,
+    @UEStd float = 0, @Typ int = 0, @ÜKat int = 0, @Tage float = 0, @AusloeseID int = -1
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC ZeitErf_KolonneZeitenBuchen @RechnerID, @UserID, @SatzID, @Datum, NULL, NULL, @Kolonne, @Gruppe, @Arbeitszeit, @Lohn, @Lohnart, @Pause,
+        @Multi, @Bemerkung, @Art, @ProjektNr, @KST, @UEStd, @Typ, @ÜKat, @Tage, @AusloeseID
+END
+GO
+-- ZeitErf_GetEinzelTagWerte: the day's schedule of an employee (category, start, end, break): his deviation for
+-- that day if there is one, else the day @TagNr (1 Monday .. 7 Sunday) of the week model @WochenID.
+CREATE PROCEDURE [dbo].[ZeitErf_GetEinzelTagWerte] @Datum datetime, @MaId int, @TagNr int, @WochenID int
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Tag datetime = CONVERT(datetime, CONVERT(date, @Datum))
+    IF EXISTS (SELECT TagesAbweichungID FROM ZeitErf_TagesAbweichung WHERE ObjID = @MaId AND Datum >= @Tag AND Datum < DATEADD(day, 1, @Tag))
+        SELECT KategorieID, Beginn, Ende, Pause FROM ZeitErf_TagesAbweichung
+        WHERE ObjID = @MaId AND Datum >= @Tag AND Datum < DATEADD(day, 1, @Tag) ORDER BY KategorieID
+    ELSE
+        SELECT KategorieID, Beginn, Ende, Pause FROM ZeitErf_WochenModell
+        WHERE WochenID = @WochenID AND Wochentag = @TagNr AND ISNULL(Aktiviert, 1) = 1 ORDER BY KategorieID
+END
+GO
+-- ZeitErf_ZeitUeberschneidung: the times (Von, Bis) of the employee on that day that overlap @Von-@Bis ('HH:mm';
+-- an end of 00:00 is midnight).
+CREATE PROCEDURE [dbo].[ZeitErf_ZeitUeberschneidung] @Von nvarchar(10), @Bis nvarchar(10), @Datum datetime, @Adrnr int
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Tag datetime = CONVERT(datetime, CONVERT(date, @Datum))
+    DECLARE @V nvarchar(5) = RIGHT('0' + LTRIM(@Von), 5), @B nvarchar(5) = RIGHT('0' + LTRIM(@Bis), 5)
+    IF @B = '00:00' SET @B = '24:00'
+    SELECT Von, Bis FROM ZF_Personal_Zeiten
+    WHERE AdrGruppe = 4 AND AdrNummer = @Adrnr AND BuchungsDatum >= @Tag AND BuchungsDatum < DATEADD(day, 1, @Tag)
+        AND Von IS NOT NULL AND Bis IS NOT NULL AND CONVERT(varchar(5), Von, 108) < @B
+        AND (CASE WHEN CONVERT(varchar(5), Bis, 108) = '00:00' THEN '24:00' ELSE CONVERT(varchar(5), Bis, 108) END) > @V
+    ORDER BY Von
+END
+GO
+-- ZeitErf_ZeitenBuchenBlockzeit (002 ZeitErfBuchenBlockzeit): one time for each day from @DatumVon to @DatumBis on
+-- which the employee works by his schedule (his deviation of the day or his week model @AzModell), leaving out the
+-- holidays the caller put into #tmpFeiertageBlockBuchen. @SollGleichIst books the schedule's own start, end and
+-- break instead of the ones entered. Hands back the SatzIDs.
+CREATE PROCEDURE [dbo].[ZeitErf_ZeitenBuchenBlockzeit] @RechnerID nvarchar(100) = NULL, @UserID nvarchar(50) = NULL, @SatzID int = -1,
+    @DatumVon datetime, @DatumBis datetime, @ZeitVon datetime = NULL, @ZeitBis datetime = NULL, @Mitarbeiter int, @Gruppe int = 4,
+    @Arbeitszeit float = 0, @Lohn float = 0, @Lohnart int = 0, @Pause float = 0, @Multi float = 1, @Bemerkung nvarchar(max) = NULL,
+    @AzModell int = 0, @Art varchar(1) = NULL, @ProjektNr varchar(50) = NULL, @KST varchar(50) = NULL, @UEStd float = 0, @Typ int = 0,
+    @ÜKat int = 0, @Tage float = 0, @AusloeseID int = -1, @SollGleichIst bit = 0, @KeinErgebnis bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF @KeinErgebnis = 0 CREATE TABLE #ZFBlockSatzIDs (SatzID int)
+    DECLARE @Tag datetime = CONVERT(datetime, CONVERT(date, @DatumVon)), @Ende datetime = CONVERT(datetime, CONVERT(date, @DatumBis))
+    DECLARE @Beginn datetime, @Schluss datetime, @P float, @Std float, @Neu int, @TagNr int
+    WHILE @Tag <= @Ende
+    BEGIN
+        SET @Beginn = NULL
+        SET @Schluss = NULL
+        SET @P = NULL
+        SET @TagNr = DATEDIFF(day, '19000101', @Tag) % 7 + 1
+        IF EXISTS (SELECT TagesAbweichungID FROM ZeitErf_TagesAbweichung WHERE ObjID = @Mitarbeiter AND Datum >= @Tag AND Datum < DATEADD(day, 1, @Tag))
+            SELECT TOP 1 @Beginn = Beginn, @Schluss = Ende, @P = Pause FROM ZeitErf_TagesAbweichung
+            WHERE ObjID = @Mitarbeiter AND Datum >= @Tag AND Datum < DATEADD(day, 1, @Tag) AND KategorieID = 1
+        ELSE
+            SELECT TOP 1 @Beginn = Beginn, @Schluss = Ende, @P = Pause FROM ZeitErf_WochenModell
+            WHERE WochenID = @AzModell AND Wochentag = @TagNr AND KategorieID = 1 AND ISNULL(Aktiviert, 1) = 1
+        IF @Beginn IS NOT NULL AND @Schluss IS NOT NULL AND NOT EXISTS (SELECT Typ FROM #tmpFeiertageBlockBuchen WHERE CONVERT(datetime, CONVERT(date, Datum)) = @Tag)
+        BEGIN
+            IF @SollGleichIst = 1
+            BEGIN
+                SET @Std = DATEDIFF(minute, @Beginn, @Schluss) / 60.0 - ISNULL(@P, 0)
+                EXEC ZeitErf_ZeitenBuchen @RechnerID, @UserID, -1, @Tag, @Beginn, @Schluss, @Mitarbeiter, @Gruppe, @Std, @Lohn, @Lohnart, @P,
+                    @Multi, @Bemerkung, @AzModell, @Art, @ProjektNr, @KST, @UEStd, @Typ, @ÜKat, @Tage, @AusloeseID, NULL, NULL, NULL, @Neu OUTPUT, 1
+            END
+            ELSE
+                EXEC ZeitErf_ZeitenBuchen @RechnerID, @UserID, -1, @Tag, @ZeitVon, @ZeitBis, @Mitarbeiter, @Gruppe, @Arbeitszeit, @Lohn, @Lohnart, @Pause,
+                    @Multi, @Bemerkung, @AzModell, @Art, @ProjektNr, @KST, @UEStd, @Typ, @ÜKat, @Tage, @AusloeseID, NULL, NULL, NULL, @Neu OUTPUT, 1
+            INSERT INTO #ZFBlockSatzIDs (SatzID) VALUES (@Neu)
+        END
+        SET @Tag = DATEADD(day, 1, @Tag)
+    END
+    IF @KeinErgebnis = 0
+    BEGIN
+        SELECT SatzID FROM #ZFBlockSatzIDs ORDER BY SatzID
+        DROP TABLE #ZFBlockSatzIDs
+    END
+END
+GO
+CREATE PROCEDURE [dbo].[ZeitErf_BuchenArbeitszeitBlockzeit] @RechnerID nvarchar(100) = NULL, @UserID nvarchar(50) = NULL, @SatzID int = -1,
+    @DatumVon datetime, @DatumBis datetime, @Mitarbeiter int, @Gruppe int = 4, @Arbeitszeit float = 0, @Lohn float = 0, @Lohnart int = 0,
+    @Pause float = 0, @Multi float = 1, @Bemerkung nvarchar(max) = NULL, @AzModell int = 0, @Art varchar(1) = NULL, @ProjektNr varchar(50) = NULL,
+    @KST varchar(50) = NULL, @UEStd float = 0, @Typ int = 0, @ÜKat int = 0, @Tage float = 0, @AusloeseID int = -1
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC ZeitErf_ZeitenBuchenBlockzeit @RechnerID, @UserID, @SatzID, @DatumVon, @DatumBis, NULL, NULL, @Mitarbeiter, @Gruppe, @Arbeitszeit, @Lohn,
+        @Lohnart, @Pause, @Multi, @Bemerkung, @AzModell, @Art, @ProjektNr, @KST, @UEStd, @Typ, @ÜKat, @Tage, @AusloeseID, 0
+END
+GO
+-- The crew's block booking: the block booking of each crew member, by his own model.
+CREATE PROCEDURE [dbo].[ZeitErf_KolonneZeitenBuchenBlockzeit] @RechnerID nvarchar(100) = NULL, @UserID nvarchar(50) = NULL, @SatzID int = -1,
+    @DatumVon datetime, @DatumBis datetime, @ZeitVon datetime = NULL, @ZeitBis datetime = NULL, @Kolonne int, @Gruppe int = 4,
+    @Arbeitszeit float = 0, @Lohn float = 0, @Lohnart int = 0, @Pause float = 0, @Multi float = 1, @Bemerkung nvarchar(max) = NULL,
+    @Art varchar(1) = NULL, @ProjektNr varchar(50) = NULL, @KST varchar(50) = NULL, @UEStd float = 0, @Typ int = 0, @ÜKat int = 0,
+    @Tage float = 0, @AusloeseID int = -1, @SollGleichIst bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    CREATE TABLE #ZFBlockSatzIDs (SatzID int)
+    DECLARE @MA int = -1, @Modell int, @Neu int, @LohnMA float = CASE WHEN @Typ = 1 THEN @Lohn ELSE 0 END
+    WHILE 1 = 1
+    BEGIN
+        SET @Neu = NULL
+        SELECT @Neu = MIN(FID_AdressNr) FROM Kolonnen_Zusammenstellung WHERE FID_KolonneID = @Kolonne AND FID_AdressGrp = @Gruppe AND FID_AdressNr > @MA
+        IF @Neu IS NULL BREAK
+        SET @MA = @Neu
+        SET @Modell = 0
+        SELECT @Modell = ModellID FROM ZF_Personal_SollArbeitszeiten WHERE AdrGruppe = @Gruppe AND AdrNummer = @MA
+        EXEC ZeitErf_ZeitenBuchenBlockzeit @RechnerID, @UserID, -1, @DatumVon, @DatumBis, @ZeitVon, @ZeitBis, @MA, @Gruppe, @Arbeitszeit, @LohnMA,
+            @Lohnart, @Pause, @Multi, @Bemerkung, @Modell, @Art, @ProjektNr, @KST, @UEStd, @Typ, @ÜKat, @Tage, @AusloeseID, @SollGleichIst, 1
+    END
+    SELECT SatzID FROM #ZFBlockSatzIDs ORDER BY SatzID
+    DROP TABLE #ZFBlockSatzIDs
+END
+GO
+CREATE PROCEDURE [dbo].[ZeitErf_KolonneArbeitsZeitenBuchenBlockzeit] @RechnerID nvarchar(100) = NULL, @UserID nvarchar(50) = NULL, @SatzID int = -1,
+    @DatumVon datetime, @DatumBis datetime, @Kolonne int, @Gruppe int = 4, @Arbeitszeit float = 0, @Lohn float = 0, @Lohnart int = 0,
+    @Pause float = 0, @Multi float = 1, @Bemerkung nvarchar(max) = NULL, @Art varchar(1) = NULL, @ProjektNr varchar(50) = NULL,
+    @KST varchar(50) = NULL, @UEStd float = 0, @Typ int = 0, @ÜKat int = 0, @Tage float = 0, @AusloeseID int = -1
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC ZeitErf_KolonneZeitenBuchenBlockzeit @RechnerID, @UserID, @SatzID, @DatumVon, @DatumBis, NULL, NULL, @Kolonne, @Gruppe, @Arbeitszeit,
+        @Lohn, @Lohnart, @Pause, @Multi, @Bemerkung, @Art, @ProjektNr, @KST, @UEStd, @Typ, @ÜKat, @Tage, @AusloeseID, 0
+END
+GO
+-- ZeitErf_KostenUeberwachungBuchen (002 ZeitErfBuchenClass): hands a booked time to the cost control of its
+-- project/order: an allowance (@Sondertyp 1) as special cost linked in ZF_Auslöse_OÜ_Link, an equipment time
+-- (@Sondertyp 4) under W with the equipment's address in Projekt_KST_AusstattungVerknüpfung, any other time as
+-- wage (cost type 0) with the employee as resource, linked in ZF_OÜ_Link. A time booked before is replaced.
+CREATE PROCEDURE [dbo].[ZeitErf_KostenUeberwachungBuchen] @Sondertyp int = 0, @SatzID int, @VorgangsArt varchar(1), @VorgangsNr varchar(10),
+    @KST varchar(10) = NULL, @Menge float = 0, @Bemerkung varchar(max) = NULL, @MitarbeiterNr int = NULL, @BuchungsDatum datetime,
+    @AusstattungsAdrNummer int = 0, @BruttoEinzelPreis float = 0, @NettoEinzelPreis float = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @LfdNr int
+    EXEC KÜ_CreateKostenüberwachung @VorgangsArt, @VorgangsNr, ''
+    IF @Sondertyp = 1
+    BEGIN
+        DELETE FROM Projekt_Kostenstellen WHERE EXISTS (SELECT SatzID FROM ZF_Auslöse_OÜ_Link L WHERE L.SatzID = @SatzID
+            AND L.Art = Projekt_Kostenstellen.Art AND L.ProjektNr = Projekt_Kostenstellen.ProjektNr AND L.LfdNr = Projekt_Kostenstellen.LfdNr)
+        DELETE FROM ZF_Auslöse_OÜ_Link WHERE SatzID = @SatzID
+        EXEC KÜ_AddBuchungAuslöseAusZeiterfassung @VorgangsArt, @VorgangsNr, @BuchungsDatum, @KST, @NettoEinzelPreis, @BruttoEinzelPreis,
+            @Bemerkung, NULL, @SatzID, @LfdNr OUTPUT
+        UPDATE Projekt_Kostenstellen SET RessID = @MitarbeiterNr WHERE Art = @VorgangsArt AND ProjektNr = @VorgangsNr AND LfdNr = @LfdNr
+    END
+    ELSE IF @Sondertyp = 4
+    BEGIN
+        DELETE FROM Projekt_Kostenstellen WHERE EXISTS (SELECT SatzID FROM Projekt_KST_AusstattungVerknüpfung L WHERE L.SatzID = @SatzID
+            AND L.Art = Projekt_Kostenstellen.Art AND L.ProjektNr = Projekt_Kostenstellen.ProjektNr AND L.LfdNr = Projekt_Kostenstellen.LfdNr)
+        DELETE FROM Projekt_KST_AusstattungVerknüpfung WHERE SatzID = @SatzID
+        EXEC KÜ_AddSatz 'W', @VorgangsNr, @LfdNr OUTPUT
+        EXEC KÜ_SetBuchung 'W', @VorgangsNr, @LfdNr, @BuchungsDatum, 0, @KST, @MitarbeiterNr, @NettoEinzelPreis, @BruttoEinzelPreis, @Menge, @Bemerkung, NULL
+        INSERT INTO Projekt_KST_AusstattungVerknüpfung (Art, ProjektNr, LfdNr, AdrGruppe, AdrNummer, Ausstattung, SatzID)
+        VALUES ('W', @VorgangsNr, @LfdNr, 21, @AusstattungsAdrNummer, TRY_CONVERT(int, @VorgangsNr), @SatzID)
+    END
+    ELSE
+    BEGIN
+        DELETE FROM Projekt_Kostenstellen WHERE EXISTS (SELECT SatzID FROM ZF_OÜ_Link L WHERE L.SatzID = @SatzID
+            AND L.Art = Projekt_Kostenstellen.Art AND L.ProjektNr = Projekt_Kostenstellen.ProjektNr AND L.LfdNr = Projekt_Kostenstellen.LfdNr)
+        DELETE FROM ZF_OÜ_Link WHERE SatzID = @SatzID
+        EXEC KÜ_AddSatz @VorgangsArt, @VorgangsNr, @LfdNr OUTPUT
+        EXEC KÜ_SetBuchung @VorgangsArt, @VorgangsNr, @LfdNr, @BuchungsDatum, 0, @KST, @MitarbeiterNr, @NettoEinzelPreis, @BruttoEinzelPreis, @Menge, @Bemerkung, NULL
+        INSERT INTO ZF_OÜ_Link (Art, ProjektNr, LfdNr, SatzID) VALUES (@VorgangsArt, @VorgangsNr, @LfdNr, @SatzID)
+    END
+END
+GO
+-- The block booking's hand-over: each time in #SatzIDKostenueberwachungBlock with its own day, hours, factor and note.
+CREATE PROCEDURE [dbo].[ZeitErf_KostenUeberwachungBuchenBlockzeit] @Sondertyp int = 0, @SatzID int = -1, @VorgangsArt varchar(1), @VorgangsNr varchar(10),
+    @KST varchar(10) = NULL, @Menge float = 0, @Bemerkung varchar(max) = NULL, @MitarbeiterNr int = NULL, @BuchungsDatum datetime = NULL,
+    @BuchungsDatumBis datetime = NULL, @AusstattungsAdrNummer int = 0, @BruttoEinzelPreis float = 0, @NettoEinzelPreis float = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @ID int = -1, @Neu int, @Tag datetime, @Std float, @Faktor float, @Notiz varchar(max), @MA int, @Stelle varchar(10), @Preis float
+    WHILE 1 = 1
+    BEGIN
+        SET @Neu = NULL
+        SELECT @Neu = MIN(SatzID) FROM #SatzIDKostenueberwachungBlock WHERE SatzID > @ID
+        IF @Neu IS NULL BREAK
+        SET @ID = @Neu
+        SELECT @Tag = ISNULL(BuchungsDatum, @BuchungsDatum), @Std = ISNULL(Menge, @Menge), @Faktor = ISNULL(Multi, 1), @Notiz = ISNULL(Bemerkung, @Bemerkung),
+            @MA = ISNULL(AdrNummer, @MitarbeiterNr), @Stelle = ISNULL(Kostenstelle, @KST) FROM ZF_Personal_Zeiten WHERE SatzID = @ID
+        IF @Sondertyp = 1
+            SELECT @Tag = ISNULL(BuchungsDatum, @BuchungsDatum), @Std = 1, @Faktor = 1, @Notiz = 'Auslöse', @MA = ISNULL(AdrNummer, @MitarbeiterNr),
+                @Stelle = ISNULL(Kostenstelle, @KST), @NettoEinzelPreis = ISNULL(Ausloese, @NettoEinzelPreis) FROM ZF_Personal_Ausloese WHERE ID = @ID
+        IF @Faktor < 1 SET @Faktor = 1
+        SET @Preis = @NettoEinzelPreis * @Faktor
+        EXEC ZeitErf_KostenUeberwachungBuchen @Sondertyp, @ID, @VorgangsArt, @VorgangsNr, @Stelle, @Std, @Notiz, @MA, @Tag, @AusstattungsAdrNummer, @Preis, @Preis
+    END
+END
+GO
+-- ZeitErf_LoadData (002 ZeitErfBuchungenDaten, ZeitErfBuchungenDatenStapelLoeschen): the bookings list, times and
+-- allowances (A = 1, SatzID = the allowance's ID), narrowed by the parameters given: from @LetztesDatum, one employee,
+-- a period, Art and number, one day (@Datum 'dd.MM.yyyy'); @Top gives the first, @Bottom the last n rows.
+CREATE PROCEDURE [dbo].[ZeitErf_LoadData] @LetztesDatum datetime = NULL, @MAEingrenzen int = 0, @Top int = NULL, @Bottom int = NULL,
+    @FilterBeginn datetime = NULL, @FilterEnde datetime = NULL, @Art varchar(1) = '', @ProjektNr varchar(50) = '', @Datum nvarchar(10) = NULL
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Tag datetime = NULL, @Ende datetime = NULL
+    IF ISNULL(@Datum, '') <> '' SET @Tag = CONVERT(datetime, @Datum, 104)
+    IF @FilterEnde IS NOT NULL SET @Ende = DATEADD(day, 1, CONVERT(datetime, CONVERT(date, @FilterEnde)))
+    CREATE TABLE #ZFDaten (SatzID int, Art varchar(1), ProjektNr varchar(50), AdrNummer int, Mitarbeiter varchar(255), Datum datetime,
+        [Zeit von] datetime, [Zeit bis] datetime, Pausen float, Stunden float, Multi float, Lohnkosten float, Kostenstelle varchar(50),
+        Lohnart varchar(50), ZA bit, K bit, U bit, bez bit, Bemerkung nvarchar(max), Überstunden bit, ÜKat int, Tag float, A bit,
+        AusloeseID int, Arbeitswerte float, PosLat float, PosLng float)
+    INSERT INTO #ZFDaten
+    SELECT Z.SatzID, Z.Art, Z.ProjektNr, Z.AdrNummer, A.Name1, Z.BuchungsDatum, Z.Von, Z.Bis, Z.Pause, ROUND(Z.Menge, 2), Z.Multi,
+        Z.LohnkostenEinzel, Z.Kostenstelle, Z.Lohnart, Z.ZA, Z.Krank, Z.Urlaub, Z.ÜStdBezahlt, Z.Bemerkung, Z.Überstunden, Z.ÜKat, Z.Tag, 0,
+        Z.AusloeseID, Z.Arbeitswerte, ISNULL(Z.PosLat, 0), ISNULL(Z.PosLng, 0)
+    FROM ZF_Personal_Zeiten Z LEFT JOIN Adressen A ON A.Gruppe = Z.AdrGruppe AND A.Nummer = Z.AdrNummer
+    INSERT INTO #ZFDaten
+    SELECT P.ID, P.Art, P.ProjektNr, P.AdrNummer, A.Name1, P.BuchungsDatum, NULL, NULL, NULL, NULL, NULL, P.Ausloese, P.Kostenstelle, NULL,
+        0, 0, 0, 0, P.Bemerkung, 0, 0, NULL, 1, P.AusloeseID, NULL, 0, 0
+    FROM ZF_Personal_Ausloese P LEFT JOIN Adressen A ON A.Gruppe = P.AdrGruppe AND A.Nummer = P.AdrNummer
+    DELETE FROM #ZFDaten WHERE (@LetztesDatum IS NOT NULL AND Datum < @LetztesDatum)
+        OR (ISNULL(@MAEingrenzen, 0) <> 0 AND ISNULL(AdrNummer, -1) <> @MAEingrenzen)
+        OR (@FilterBeginn IS NOT NULL AND Datum < @FilterBeginn) OR (@Ende IS NOT NULL AND Datum >= @Ende)
+        OR (ISNULL(@Art, '') <> '' AND ISNULL(Art, '') <> @Art) OR (ISNULL(@ProjektNr, '') <> '' AND ISNULL(ProjektNr, '') <> @ProjektNr)
+        OR (@Tag IS NOT NULL AND (Datum < @Tag OR Datum >= DATEADD(day, 1, @Tag)))
+    IF @Top IS NOT NULL
+        SELECT TOP (@Top) * FROM #ZFDaten ORDER BY Datum, [Zeit von], SatzID
+    ELSE IF @Bottom IS NOT NULL
+        SELECT * FROM (SELECT TOP (@Bottom) * FROM #ZFDaten ORDER BY Datum DESC, [Zeit von] DESC, SatzID DESC) L ORDER BY Datum, [Zeit von], SatzID
+    ELSE
+        SELECT * FROM #ZFDaten ORDER BY Datum, [Zeit von], SatzID
+    DROP TABLE #ZFDaten
+END
+GO
+-- ZeitErf_GetGebSamSonFeiertage (002 Monatsabschluss): the hours the employee booked on the month's holidays,
+-- Saturdays and Sundays that the caller put into #TmpFeiertage, #TmpSamstage and #TmpSonntage (Tag, Stunden).
+CREATE PROCEDURE [dbo].[ZeitErf_GetGebSamSonFeiertage] @Monteur int
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT 'Feiertage' AS Tag, ISNULL(SUM(Menge), 0) AS Stunden FROM ZF_Personal_Zeiten WHERE AdrGruppe = 4 AND AdrNummer = @Monteur
+        AND CONVERT(date, BuchungsDatum) IN (SELECT CONVERT(date, Datum) FROM #TmpFeiertage)
+    UNION ALL
+    SELECT 'Samstage', ISNULL(SUM(Menge), 0) FROM ZF_Personal_Zeiten WHERE AdrGruppe = 4 AND AdrNummer = @Monteur
+        AND CONVERT(date, BuchungsDatum) IN (SELECT CONVERT(date, Datum) FROM #TmpSamstage)
+    UNION ALL
+    SELECT 'Sonntage', ISNULL(SUM(Menge), 0) FROM ZF_Personal_Zeiten WHERE AdrGruppe = 4 AND AdrNummer = @Monteur
+        AND CONVERT(date, BuchungsDatum) IN (SELECT CONVERT(date, Datum) FROM #TmpSonntage)
+END
+GO
+-- ZeitErf_LoadMonatsabschlussAusloese (002 Monatsabschluss): the employee's allowances from @Von to @Bis.
+CREATE PROCEDURE [dbo].[ZeitErf_LoadMonatsabschlussAusloese] @Monteur int, @Von datetime, @Bis datetime
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT P.BuchungsDatum AS Datum, P.Art, P.ProjektNr, ISNULL(A.Bezeichnung, '') AS Bezeichnung, P.Ausloese AS Betrag
+    FROM ZF_Personal_Ausloese P LEFT JOIN ZeitErf_Ausloese A ON A.AusloeseID = P.AusloeseID
+    WHERE P.AdrGruppe = 4 AND P.AdrNummer = @Monteur AND P.BuchungsDatum >= @Von AND P.BuchungsDatum < DATEADD(day, 1, @Bis)
+    ORDER BY P.BuchungsDatum
+END
+GO
+-- ZeitErf_AZModellHinzufuegen / ZeitErf_FlexAZModellHinzufuegen (002 ZeitErfArbeitszeiten): a new working-time model
+-- (flexible or not) named @Name, its own number as its standard week model, with its row of times.
+CREATE PROCEDURE [dbo].[ZeitErf_AZModellHinzufuegen] @Name nvarchar(100), @FlexModell bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @ID int
+    INSERT INTO ZF_Modelle_SollMonatsArbeitszeiten (Bezeichnung, FlexModell) VALUES (@Name, @FlexModell)
+    SET @ID = SCOPE_IDENTITY()
+    UPDATE ZF_Modelle_SollMonatsArbeitszeiten SET StandardWochenModellID = @ID WHERE ModellID = @ID
+    INSERT INTO ZeitErf_Arbeitszeiten (FID_Modell) VALUES (@ID)
+END
+GO
+CREATE PROCEDURE [dbo].[ZeitErf_FlexAZModellHinzufuegen] @Name nvarchar(100)
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC ZeitErf_AZModellHinzufuegen @Name, 1
+END
+GO
+
+-- 004 Artikel_DatenHandling.ArtikelLöschen: deletes the articles of a dealer's order number range
+-- (an empty upper bound: the lower one), of the condition @Bedingung (a WHERE on Artikel, limited
+-- to the dealer with @NurArtikelEinesHändlersLöschen), of the whole dealer, or all articles.
+-- Without @PhysikalischLöschen they go to the recycle bin (Gelöscht, LöschDatum), their stock heads
+-- too with @LagerLöschen; with it a range deletes what lies in the bin since @LöschenVorDatum or
+-- before, the other selections delete at once, with their stock heads, movements and sub-article
+-- lists. Articles with stock stay unless @LagerLöschen; sold articles and those used as
+-- sub-articles stay with @VerwendeteNichtLöschen.
+CREATE PROCEDURE [dbo].[Artikel_Löschen] @HKZ varchar(4), @VonBestellnr varchar(30), @BisBestellNr varchar(30), @LagerLöschen bit,
+    @GanzenHändlerLöschen bit, @PhysikalischLöschen bit, @LöschenVorDatum datetime, @VerwendeteNichtLöschen bit,
+    @Bedingung nvarchar(max) = N'', @AlleArtikelLöschen bit = 0, @NurArtikelEinesHändlersLöschen bit = 1
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @sql nvarchar(max), @Bereich bit = 0
+    CREATE TABLE #ArtLoeschen (Nummer int NOT NULL, HKZ varchar(255) NULL, BestellNr varchar(255) NULL)
+    IF @AlleArtikelLöschen = 1
+        INSERT INTO #ArtLoeschen (Nummer, HKZ, BestellNr) SELECT Nummer, HKZ, BestellNr FROM Artikel
+    ELSE IF ISNULL(@Bedingung, N'') <> N''
+    BEGIN
+        SET @sql = N'INSERT INTO #ArtLoeschen (Nummer, HKZ, BestellNr) SELECT Artikel.Nummer, Artikel.HKZ, Artikel.BestellNr FROM Artikel WHERE (' + @Bedingung + N') AND (@NurHKZ = 0 OR Artikel.HKZ = @H)'
+        EXEC sp_executesql @sql, N'@NurHKZ bit, @H varchar(4)', @NurHKZ = @NurArtikelEinesHändlersLöschen, @H = @HKZ
+    END
+    ELSE IF @GanzenHändlerLöschen = 1
+        INSERT INTO #ArtLoeschen (Nummer, HKZ, BestellNr) SELECT Nummer, HKZ, BestellNr FROM Artikel WHERE HKZ = @HKZ
+    ELSE
+    BEGIN
+        SET @Bereich = 1
+        IF ISNULL(@BisBestellNr, '') = '' SET @BisBestellNr = @VonBestellnr
+        INSERT INTO #ArtLoeschen (Nummer, HKZ, BestellNr) SELECT Nummer, HKZ, BestellNr FROM Artikel
+        WHERE HKZ = @HKZ AND BestellNr >= @VonBestellnr AND BestellNr <= @BisBestellNr
+    END
+    IF @LagerLöschen = 0
+        DELETE FROM #ArtLoeschen WHERE Nummer IN (SELECT ArtikelIdent FROM LagerKopf WHERE ISNULL(Lagerbestand, 0) <> 0)
+    IF @VerwendeteNichtLöschen = 1
+        DELETE FROM #ArtLoeschen WHERE Nummer IN (SELECT Nummer FROM Artikel WHERE ISNULL(WurdeVerkauft, 0) = 1)
+            OR EXISTS (SELECT 1 FROM Artikel_UnterArtikel u WHERE u.UnterHKZ = #ArtLoeschen.HKZ AND u.UnterBestellNr = #ArtLoeschen.BestellNr)
+    IF @PhysikalischLöschen = 0
+    BEGIN
+        UPDATE Artikel SET Gelöscht = 1, LöschDatum = GETDATE() WHERE ISNULL(Gelöscht, 0) = 0 AND Nummer IN (SELECT Nummer FROM #ArtLoeschen)
+        IF @LagerLöschen = 1
+            UPDATE LagerKopf SET Gelöscht = 1, LöschDatum = GETDATE() WHERE ISNULL(Gelöscht, 0) = 0 AND ArtikelIdent IN (SELECT Nummer FROM #ArtLoeschen)
+    END
+    ELSE
+    BEGIN
+        IF @Bereich = 1
+            DELETE FROM #ArtLoeschen WHERE Nummer IN (SELECT Nummer FROM Artikel WHERE ISNULL(Gelöscht, 0) = 0 OR LöschDatum > @LöschenVorDatum)
+        DELETE FROM LagerBewegungsDaten WHERE LagerArtikelIdent IN (SELECT LagerArtikelIdent FROM LagerKopf WHERE ArtikelIdent IN (SELECT Nummer FROM #ArtLoeschen))
+        DELETE FROM LagerKopf WHERE ArtikelIdent IN (SELECT Nummer FROM #ArtLoeschen)
+        DELETE FROM Artikel_UnterArtikel WHERE EXISTS (SELECT 1 FROM #ArtLoeschen l WHERE l.HKZ = Artikel_UnterArtikel.HauptHKZ AND l.BestellNr = Artikel_UnterArtikel.HauptBestellNr)
+        DELETE FROM Artikel WHERE Nummer IN (SELECT Nummer FROM #ArtLoeschen)
+    END
+    DROP TABLE #ArtLoeschen
+END
+GO
+-- The emergency delete of every article of a dealer with its stock (Artikel_DBVoll_Löschen). The
+-- search word file has no table in this schema: @SuchWortDateiAufbauen has nothing to rebuild.
+CREATE PROCEDURE [dbo].[Artikel_Löschen_Notfall] @HKZ varchar(4), @SuchWortDateiAufbauen bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM LagerBewegungsDaten WHERE LagerArtikelIdent IN (SELECT k.LagerArtikelIdent FROM LagerKopf k INNER JOIN Artikel a ON a.Nummer = k.ArtikelIdent WHERE a.HKZ = @HKZ)
+    DELETE FROM LagerKopf WHERE ArtikelIdent IN (SELECT Nummer FROM Artikel WHERE HKZ = @HKZ)
+    DELETE FROM Artikel_UnterArtikel WHERE HauptHKZ = @HKZ
+    DELETE FROM Artikel WHERE HKZ = @HKZ
+END
+GO
+-- Deletes the dealer's articles whose product group (main group, and the sub-group unless the
+-- marked row has none) is marked "not to take over" (WarenGruppen.NichtÜbernehmen); articles in
+-- stock stay (Artikel_RabWarPreisZusch, "Artikel bereinigen").
+CREATE PROCEDURE [dbo].[ArtikelLöschen_Waregruppen_NichtÜbernehmen] @HKZ varchar(4)
+AS
+BEGIN
+    SET NOCOUNT ON
+    CREATE TABLE #WgLoeschen (Nummer int NOT NULL, HKZ varchar(255) NULL, BestellNr varchar(255) NULL)
+    INSERT INTO #WgLoeschen (Nummer, HKZ, BestellNr)
+    SELECT a.Nummer, a.HKZ, a.BestellNr FROM Artikel a
+    WHERE a.HKZ = @HKZ
+      AND EXISTS (SELECT 1 FROM WarenGruppen w WHERE w.HKZ = a.HKZ AND w.NichtÜbernehmen = 1 AND w.Haupt = ISNULL(a.HauptWarenGruppe, '')
+                  AND (w.Unter = '' OR w.Unter = ISNULL(a.UnterWarenGruppe, '')))
+      AND NOT EXISTS (SELECT 1 FROM LagerKopf k WHERE k.ArtikelIdent = a.Nummer AND ISNULL(k.Lagerbestand, 0) <> 0)
+    DELETE FROM LagerBewegungsDaten WHERE LagerArtikelIdent IN (SELECT LagerArtikelIdent FROM LagerKopf WHERE ArtikelIdent IN (SELECT Nummer FROM #WgLoeschen))
+    DELETE FROM LagerKopf WHERE ArtikelIdent IN (SELECT Nummer FROM #WgLoeschen)
+    DELETE FROM Artikel_UnterArtikel WHERE EXISTS (SELECT 1 FROM #WgLoeschen l WHERE l.HKZ = Artikel_UnterArtikel.HauptHKZ AND l.BestellNr = Artikel_UnterArtikel.HauptBestellNr)
+    DELETE FROM Artikel WHERE Nummer IN (SELECT Nummer FROM #WgLoeschen)
+    DROP TABLE #WgLoeschen
+END
+GO
+
+-- The article search of the search windows (087/004 ArtikelSuche): every search key (1..4) must
+-- stand in one of the fields that the bits of @IN_SuchArt name (1 order no., 2 article no., 4
+-- matchcode, 8/16/32 text 1-3, 64 alternative no., 128 EAN, 256 the article's Nummer; 0: all but
+-- Nummer), at the start of the field for a "*" search, anywhere else; the dealer ("ALL"/"Alle": all),
+-- the filters, deleted ones by @IN_AnzeigeArt (0 active, 1 also deleted, 2 only deleted), only
+-- stock articles of a store (0: any), @IN_WhereBedingung (a condition on Artikel) and
+-- @IN_FreieSuchAbfrage (a query giving article numbers); at most @IN_MaxAnzahlArtikel (<= 0: all),
+-- sorted by @IN_Sortierung (a column, optionally " DESC"). With @IN_ArtikelUGS_Schreiben the hits
+-- become the workstation's search result in ArtikelUGS (Uebernehmen 0, or 1 with
+-- @IN_GefundeneZumUebernehmenMarkieren), which @IN_VorhandeneDatenFiltern searches again.
+-- Returns the hits with their stock, ordered, planned and available quantities.
+-- A macro search (@IN_MakroNummer) isn't done here: the macro's articles are not in this schema's search.
+CREATE PROCEDURE [dbo].[GetArtikel_SuchenRs] @IN_Nummer int = 0, @IN_HKZ nvarchar(4) = N'ALL', @IN_Schlüssel_1 nvarchar(50) = N'',
+    @IN_Schlüssel_2 nvarchar(50) = N'', @IN_Schlüssel_3 nvarchar(50) = N'', @IN_Schlüssel_4 nvarchar(50) = N'', @IN_SuchArt int = 255,
+    @IN_MaxAnzahlArtikel int = 100, @IN_NurLikeSuche bit = 0, @IN_MakroNummer nvarchar(15) = N'', @IN_UnscharfeSuche bit = 0,
+    @IN_NurLagerArtikel bit = 0, @IN_LagerNummer int = 0, @IN_SternchenSuche bit = 0, @IN_NeueSuche bit = 1,
+    @IN_Sortierung nvarchar(100) = N'BestellNr', @IN_ProgID nvarchar(50) = N'', @IN_Zurück bit = 0, @IN_MitEinkaufspreis bit = 0,
+    @IN_AnzeigeArt int = 0, @IN_LöschenDatum datetime = NULL, @IN_InEigenemHKZSuchen bit = 0, @IN_EigeneHKZ nvarchar(4) = N'',
+    @IN_ArtikelUGS_Schreiben bit = 0, @IN_Filter_BestellNr nvarchar(15) = N'', @IN_Filter_ArtikelNr nvarchar(15) = N'',
+    @IN_Filter_Kurztext nvarchar(40) = N'', @IN_Filter_Matchcode nvarchar(40) = N'', @IN_Filter_Warengruppe nvarchar(3) = N'',
+    @IN_Filter_Rabattgruppe nvarchar(4) = N'', @IN_Filter_VonPreis float = 0, @IN_Filter_BisPreis float = 0,
+    @IN_VorhandeneDatenFiltern bit = 0, @IN_FreieSuchAbfrage nvarchar(2000) = N'', @IN_MakroMengenMulti int = 1,
+    @IN_Filter_HKZ nvarchar(4) = N'', @IN_GefundeneZumUebernehmenMarkieren bit = 0, @IN_Filter_Verkauft bit = 0,
+    @IN_Filter_Bestand bit = 0, @IN_Filter_VonEK float = 0, @IN_Filter_BisEk float = 0, @IN_WhereBedingung nvarchar(500) = N'',
+    @IN_VollTextSuche bit = 0, @IN_Lager_VerplantMitReferenzArtikel bit = 0, @IN_Lager_VerplantVonBestandAbziehen bit = 1
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Art int = CASE WHEN ISNULL(@IN_SuchArt, 0) <= 0 THEN 255 ELSE @IN_SuchArt END
+    DECLARE @HKZ nvarchar(4) = CASE WHEN ISNULL(@IN_HKZ, N'') IN (N'', N'ALL', N'Alle', N'*') THEN N'' ELSE @IN_HKZ END
+    DECLARE @sql nvarchar(max), @Sort nvarchar(100) = LTRIM(RTRIM(ISNULL(@IN_Sortierung, N''))), @Desc nvarchar(5) = N''
+    IF @Sort LIKE N'% DESC' BEGIN SET @Desc = N' DESC' SET @Sort = LEFT(@Sort, LEN(@Sort) - 5) END
+    IF @Sort LIKE N'Artikel.%' SET @Sort = SUBSTRING(@Sort, 9, 100)
+    IF @Sort NOT IN (N'HKZ', N'BestellNr', N'ArtikelNummer', N'Matchcode', N'EuroArtikelnr', N'AlternativeArtikelNr', N'HerstellerNr',
+                     N'Text1', N'Text2', N'Brutto', N'Netto', N'Werks', N'EK', N'Nummer') SET @Sort = N'BestellNr'
+
+    CREATE TABLE #SuchKeys (Muster nvarchar(60) NOT NULL, Wert nvarchar(50) NOT NULL)
+    INSERT INTO #SuchKeys (Muster, Wert) SELECT CASE WHEN @IN_SternchenSuche = 1 THEN k.W + N'%' ELSE N'%' + k.W + N'%' END, k.W
+    FROM (SELECT LTRIM(RTRIM(ISNULL(@IN_Schlüssel_1, N''))) AS W UNION ALL SELECT LTRIM(RTRIM(ISNULL(@IN_Schlüssel_2, N'')))
+          UNION ALL SELECT LTRIM(RTRIM(ISNULL(@IN_Schlüssel_3, N''))) UNION ALL SELECT LTRIM(RTRIM(ISNULL(@IN_Schlüssel_4, N'')))) k
+    WHERE k.W <> N''
+
+    CREATE TABLE #SuchTreffer (Nummer int NOT NULL)
+    INSERT INTO #SuchTreffer (Nummer)
+    SELECT a.Nummer FROM Artikel a
+    WHERE (@HKZ = N'' OR a.HKZ = @HKZ OR (@IN_InEigenemHKZSuchen = 1 AND a.HKZ = @IN_EigeneHKZ)) AND (ISNULL(@IN_Filter_HKZ, N'') = N'' OR a.HKZ = @IN_Filter_HKZ)
+      AND (ISNULL(@IN_Nummer, 0) = 0 OR a.Nummer = @IN_Nummer)
+      AND ((@IN_AnzeigeArt = 0 AND ISNULL(a.Gelöscht, 0) = 0) OR @IN_AnzeigeArt = 1 OR (@IN_AnzeigeArt = 2 AND ISNULL(a.Gelöscht, 0) = 1))
+      AND NOT EXISTS (SELECT 1 FROM #SuchKeys k WHERE NOT (
+              ((@Art & 1) <> 0 AND ISNULL(a.BestellNr, '') LIKE k.Muster) OR ((@Art & 2) <> 0 AND ISNULL(a.ArtikelNummer, '') LIKE k.Muster)
+           OR ((@Art & 4) <> 0 AND ISNULL(a.MatchCode, '') LIKE k.Muster) OR ((@Art & 8) <> 0 AND ISNULL(a.Text1, '') LIKE k.Muster)
+           OR ((@Art & 16) <> 0 AND ISNULL(a.Text2, '') LIKE k.Muster) OR ((@Art & 32) <> 0 AND ISNULL(a.Text3, '') LIKE k.Muster)
+           OR ((@Art & 64) <> 0 AND ISNULL(a.AlternativeArtikelNr, '') LIKE k.Muster) OR ((@Art & 128) <> 0 AND ISNULL(a.EuroArtikelNr, '') LIKE k.Muster)
+           OR ((@Art & 256) <> 0 AND CAST(a.Nummer AS nvarchar(20)) = k.Wert)))
+      AND (ISNULL(@IN_Filter_BestellNr, N'') = N'' OR a.BestellNr LIKE @IN_Filter_BestellNr + N'%')
+      AND (ISNULL(@IN_Filter_ArtikelNr, N'') = N'' OR a.ArtikelNummer LIKE @IN_Filter_ArtikelNr + N'%')
+      AND (ISNULL(@IN_Filter_Kurztext, N'') = N'' OR ISNULL(a.Text1, '') + ' ' + ISNULL(a.Text2, '') LIKE N'%' + @IN_Filter_Kurztext + N'%')
+      AND (ISNULL(@IN_Filter_Matchcode, N'') = N'' OR a.MatchCode LIKE @IN_Filter_Matchcode + N'%')
+      AND (ISNULL(@IN_Filter_Warengruppe, N'') = N'' OR a.HauptWarenGruppe = @IN_Filter_Warengruppe)
+      AND (ISNULL(@IN_Filter_Rabattgruppe, N'') = N'' OR a.RabattGr = @IN_Filter_Rabattgruppe)
+      AND (ISNULL(@IN_Filter_VonPreis, 0) = 0 OR ISNULL(a.Brutto, 0) >= @IN_Filter_VonPreis)
+      AND (ISNULL(@IN_Filter_BisPreis, 0) = 0 OR ISNULL(a.Brutto, 0) <= @IN_Filter_BisPreis)
+      AND (ISNULL(@IN_Filter_VonEK, 0) = 0 OR ISNULL(a.EK, 0) >= @IN_Filter_VonEK)
+      AND (ISNULL(@IN_Filter_BisEk, 0) = 0 OR ISNULL(a.EK, 0) <= @IN_Filter_BisEk)
+      AND (@IN_Filter_Verkauft = 0 OR ISNULL(a.WurdeVerkauft, 0) = 1)
+      AND ((@IN_NurLagerArtikel = 0 AND @IN_Filter_Bestand = 0) OR EXISTS (SELECT 1 FROM LagerKopf l WHERE l.ArtikelIdent = a.Nummer
+              AND ISNULL(l.Gelöscht, 0) = 0 AND (ISNULL(@IN_LagerNummer, 0) <= 0 OR l.Lagernummer = @IN_LagerNummer) AND (@IN_Filter_Bestand = 0 OR l.Lagerbestand > 0)))
+      AND (@IN_VorhandeneDatenFiltern = 0 OR a.Nummer IN (SELECT u.Nummer FROM ArtikelUGS u WHERE u.ProgID = @IN_ProgID AND ISNULL(u.Uebernehmen, 0) = 0))
+    IF ISNULL(@IN_WhereBedingung, N'') <> N''
+    BEGIN
+        SET @sql = N'DELETE FROM #SuchTreffer WHERE Nummer NOT IN (SELECT Artikel.Nummer FROM Artikel WHERE ' + @IN_WhereBedingung + N')'
+        EXEC (@sql)
+    END
+    IF ISNULL(@IN_FreieSuchAbfrage, N'') LIKE N'SELECT %'
+    BEGIN
+        SET @sql = N'DELETE FROM #SuchTreffer WHERE Nummer NOT IN (' + @IN_FreieSuchAbfrage + N')'
+        EXEC (@sql)
+    END
+
+    CREATE TABLE #SuchErgebnis (Nummer int, HKZ varchar(255), BestellNr varchar(255), ArtikelNummer varchar(255), Matchcode varchar(255),
+        EuroArtikelNr varchar(255), AlternativeArtikelNr varchar(255), HerstellerNr varchar(255), Kurztext varchar(800), Text1 varchar(255),
+        Text2 varchar(255), Text3 varchar(255), Brutto float, Netto float, Werks float, EK float, ListenVK float, PreisArt varchar(10),
+        MengenEinheit varchar(255), PreisPer int, Warengruppe varchar(255), Lagerbestand float, Bestellt float, Verplant float,
+        Disponibel float, Gelöscht bit, Zeile int)
+    SET @sql = N'INSERT INTO #SuchErgebnis (Nummer, HKZ, BestellNr, ArtikelNummer, Matchcode, EuroArtikelNr, AlternativeArtikelNr, HerstellerNr, Kurztext,'
+        + N' Text1, Text2, Text3, Brutto, Netto, Werks, EK, ListenVK, PreisArt, MengenEinheit, PreisPer, Warengruppe, Gelöscht) SELECT'
+        + CASE WHEN ISNULL(@IN_MaxAnzahlArtikel, 0) > 0 THEN N' TOP ' + CAST(@IN_MaxAnzahlArtikel AS nvarchar(20)) ELSE N'' END
+        + N' a.Nummer, a.HKZ, a.BestellNr, a.ArtikelNummer, a.MatchCode, a.EuroArtikelNr, a.AlternativeArtikelNr, a.HerstellerNr,'
+        + N' ISNULL(a.Text1, '''') + '' '' + ISNULL(a.Text2, ''''), a.Text1, a.Text2, a.Text3, a.Brutto, a.Netto, a.Werks, a.EK, a.VKListe, '''','
+        + N' a.MengenEinheit, a.PreisPer, a.HauptWarenGruppe, ISNULL(a.Gelöscht, 0) FROM Artikel a WHERE a.Nummer IN (SELECT Nummer FROM #SuchTreffer)'
+        + N' ORDER BY a.' + @Sort + @Desc + N', a.HKZ, a.BestellNr'
+    EXEC (@sql)
+    UPDATE #SuchErgebnis SET
+        Lagerbestand = (SELECT ISNULL(SUM(l.Lagerbestand), 0) FROM LagerKopf l WHERE l.ArtikelIdent = #SuchErgebnis.Nummer AND ISNULL(l.Gelöscht, 0) = 0
+                        AND (ISNULL(@IN_LagerNummer, 0) <= 0 OR l.Lagernummer = @IN_LagerNummer)),
+        Bestellt = (SELECT ISNULL(SUM(ISNULL(e.Stueck, 0) - ISNULL(e.LieferMenge, 0)), 0) FROM BestellElemente e INNER JOIN BestellKopf k ON k.Nummer = e.KopfNummer
+                    WHERE e.HKZ = #SuchErgebnis.HKZ AND e.BestellNummer = #SuchErgebnis.BestellNr AND e.Bestellt <> 0 AND e.Ware_Gekommen = 0 AND k.Abgeschlossen = 0),
+        Verplant = (SELECT ISNULL(SUM(ISNULL(e.LagerMenge, 0)), 0) FROM BestellElemente e
+                    WHERE e.HKZ = #SuchErgebnis.HKZ AND e.BestellNummer = #SuchErgebnis.BestellNr AND e.LagerGebucht = 0)
+    UPDATE #SuchErgebnis SET Disponibel = Lagerbestand - CASE WHEN @IN_Lager_VerplantVonBestandAbziehen = 1 THEN Verplant ELSE 0 END
+
+    IF @IN_ArtikelUGS_Schreiben = 1
+    BEGIN
+        IF @IN_NeueSuche = 1 OR @IN_VorhandeneDatenFiltern = 1
+            DELETE FROM ArtikelUGS WHERE ProgID = @IN_ProgID AND ISNULL(Uebernehmen, 0) = 0
+        INSERT INTO ArtikelUGS (ProgID, Uebernehmen, Nummer, HKZ, BestellNr, ArtikelNummer, AlternativeArtikelNr, EuroArtikelNr, HerstellerNr,
+            RevNummer, Matchcode, Text1, Text2, Text3, LangTextImmerDrucken, Menge, MengenEinheit, PreisPer, EK, Brutto, Netto, ListenVk, Werkspreis,
+            Mwst, LohnMinuten, LohnMinutenEigen, Para35Anteil, Warengruppe, Kennung, ZuschlagGruppe, Lager, LagerBestand, Menge_Bestellt,
+            Menge_Disponibel, Menge_Verplant, Statistik_StueckVK, Gelöscht, Löschdatum, AnlageDatum, AenderungsDatum, PreisAenderungsDatum,
+            BewegungsDatum, LetztEKDatum)
+        SELECT @IN_ProgID, @IN_GefundeneZumUebernehmenMarkieren, a.Nummer, a.HKZ, a.BestellNr, a.ArtikelNummer, a.AlternativeArtikelNr, a.EuroArtikelNr,
+            a.HerstellerNr, a.RevNummer, a.MatchCode, a.Text1, a.Text2, a.Text3, a.LangTextImmerDrucken, 1, a.MengenEinheit, a.PreisPer, a.EK, a.Brutto,
+            a.Netto, a.VKListe, a.Werks, a.Mwst, a.LohnMinuten, a.EigeneLohnminuten, a.Para35Anteil, a.HauptWarenGruppe, a.Kennung, a.ZuschlGr,
+            @IN_LagerNummer, s.Lagerbestand, s.Bestellt, s.Disponibel, s.Verplant, a.Verkauft, a.Gelöscht, a.LöschDatum, a.AnlageDatum,
+            a.AenderungsDatum, a.PreisAenderungsDatum, a.BewegungsDatum, a.LetztEKDatum
+        FROM #SuchErgebnis s INNER JOIN Artikel a ON a.Nummer = s.Nummer
+        WHERE NOT EXISTS (SELECT 1 FROM ArtikelUGS u WHERE u.ProgID = @IN_ProgID AND u.Nummer = s.Nummer AND ISNULL(u.Uebernehmen, 0) = 0)
+    END
+    SET @sql = N'SELECT * FROM #SuchErgebnis ORDER BY ' + @Sort + @Desc + N', HKZ, BestellNr'
+    EXEC (@sql)
+    DROP TABLE #SuchErgebnis
+    DROP TABLE #SuchTreffer
+    DROP TABLE #SuchKeys
+END
+GO
+-- The dealers in the workstation's search result (@IN_Tabelle 'ArtikelUGS') or all dealers
+-- ('Händler'), with the number of their articles there.
+CREATE PROCEDURE [dbo].[Artikel_GetHändlerInSuchErgebnis] @IN_Tabelle nvarchar(50), @IN_ProgId nvarchar(50)
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF @IN_Tabelle = N'ArtikelUGS'
+        SELECT u.HKZ AS Nummer, u.HKZ, MAX(h.Name) AS Name, COUNT(*) AS Anzahl
+        FROM ArtikelUGS u LEFT JOIN Händler h ON h.Nummer = u.HKZ
+        WHERE u.ProgID = @IN_ProgId AND ISNULL(u.Uebernehmen, 0) = 0
+        GROUP BY u.HKZ ORDER BY u.HKZ
+    ELSE
+        SELECT h.Nummer, h.Nummer AS HKZ, h.Name, (SELECT COUNT(*) FROM Artikel a WHERE a.HKZ = h.Nummer AND ISNULL(a.Gelöscht, 0) = 0) AS Anzahl
+        FROM Händler h ORDER BY h.Nummer
+END
+GO
+-- The main product groups in the workstation's search result (@IN_Tabelle 'ArtikelUGS') or of the
+-- dealer's product groups ('Warengruppen'; 'Alle': every dealer), with their article count when
+-- @IN_AnzahlAusgeben. Gruppe is what the search filters on.
+CREATE PROCEDURE [dbo].[Artikel_GetWarengruppenInSuchErgebnis] @IN_Tabelle nvarchar(50), @IN_ProgId nvarchar(50), @IN_AnzahlAusgeben bit = 1, @IN_HKZ nvarchar(10) = N'Alle'
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @HKZ nvarchar(10) = CASE WHEN ISNULL(@IN_HKZ, N'') IN (N'', N'Alle', N'ALL') THEN N'' ELSE @IN_HKZ END
+    IF @IN_Tabelle = N'ArtikelUGS'
+        SELECT ISNULL(u.Warengruppe, '') AS Gruppe,
+               (SELECT MAX(w.Bezeichnung) FROM WarenGruppen w WHERE w.Haupt = ISNULL(u.Warengruppe, '') AND (w.Unter = '' OR w.Unter IS NULL) AND (@HKZ = N'' OR w.HKZ = @HKZ)) AS Bezeichnung,
+               CASE WHEN @IN_AnzahlAusgeben = 1 THEN COUNT(*) ELSE 0 END AS Anzahl, ISNULL(u.Warengruppe, '') AS Sortierung
+        FROM ArtikelUGS u
+        WHERE u.ProgID = @IN_ProgId AND ISNULL(u.Uebernehmen, 0) = 0 AND (@HKZ = N'' OR u.HKZ = @HKZ)
+        GROUP BY ISNULL(u.Warengruppe, '') ORDER BY ISNULL(u.Warengruppe, '')
+    ELSE
+        SELECT w.Haupt AS Gruppe, MAX(w.Bezeichnung) AS Bezeichnung,
+               CASE WHEN @IN_AnzahlAusgeben = 1 THEN (SELECT COUNT(*) FROM Artikel a WHERE a.HauptWarenGruppe = w.Haupt AND ISNULL(a.Gelöscht, 0) = 0 AND (@HKZ = N'' OR a.HKZ = @HKZ)) ELSE 0 END AS Anzahl,
+               w.Haupt AS Sortierung
+        FROM WarenGruppen w WHERE (@HKZ = N'' OR w.HKZ = @HKZ)
+        GROUP BY w.Haupt ORDER BY w.Haupt
+END
+GO
+-- The prices of the workstation's search result (ArtikelUGS): the surcharges of each article's
+-- discount group (RabattGruppen of its HKZ) for orders and small parts with their multipliers, the
+-- copper surcharge (CU weight per 100 at @IN_Kupferpreis) with @IN_MitKupferZuschlag, the list price
+-- per unit with @IN_PreisPerBeruecksichtigen, in the project currency (@IN_WährungsFaktor), rounded to cents with @IN_PreiseRunden.
+CREATE PROCEDURE [dbo].[GetArtikel_SuchenRs_PreisBerechnung] @IN_ProgID nvarchar(50), @IN_ArtikelUGS_Schreiben bit = 1, @IN_AufrufVonModul int = 0,
+    @IN_PreiseRunden bit = 1, @IN_MitRundungsTabelle bit = 0, @IN_MitKupferZuschlag bit = 0, @IN_Preisgruppe nvarchar(10) = N'',
+    @IN_PreisPerBeruecksichtigen bit = 0, @IN_EkMitDreiNachkomma bit = 0, @IN_Kupferpreis float = 0, @IN_Hauswährung int = 1,
+    @IN_Projektwährung int = 1, @IN_ZuschlagsMultiAuchFuerListe bit = 0, @IN_WährungsFaktor float = 1
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Faktor float = CASE WHEN ISNULL(@IN_WährungsFaktor, 0) = 0 THEN 1 ELSE @IN_WährungsFaktor END
+    DECLARE @Stellen int = CASE WHEN @IN_PreiseRunden = 1 THEN CASE WHEN @IN_EkMitDreiNachkomma = 1 THEN 3 ELSE 2 END ELSE 6 END
+    UPDATE ArtikelUGS SET
+        ZuschlagVk = ISNULL((SELECT r.Zuschlag FROM RabattGruppen r INNER JOIN Artikel a ON r.HKZ = a.HKZ AND r.Nummer = a.RabattGr WHERE a.Nummer = ArtikelUGS.Nummer), 0),
+        ZuschlagVKKleinteile = ISNULL((SELECT r.ZuschlagKleinteile FROM RabattGruppen r INNER JOIN Artikel a ON r.HKZ = a.HKZ AND r.Nummer = a.RabattGr WHERE a.Nummer = ArtikelUGS.Nummer), 0),
+        Rab_ZuschlagGruppeAuftrag = ISNULL((SELECT r.ZuschlagGruppe FROM RabattGruppen r INNER JOIN Artikel a ON r.HKZ = a.HKZ AND r.Nummer = a.RabattGr WHERE a.Nummer = ArtikelUGS.Nummer), ''),
+        Rab_ZuschlagGruppeKleinteile = ISNULL((SELECT r.ZuschlagGruppeKleinteile FROM RabattGruppen r INNER JOIN Artikel a ON r.HKZ = a.HKZ AND r.Nummer = a.RabattGr WHERE a.Nummer = ArtikelUGS.Nummer), ''),
+        EK = ROUND(ISNULL((SELECT a.EK FROM Artikel a WHERE a.Nummer = ArtikelUGS.Nummer), ISNULL(EK, 0)) * @Faktor
+             / CASE WHEN @IN_PreisPerBeruecksichtigen = 1 AND ISNULL(CAST(PreisPer AS float), 0) > 0 THEN CAST(PreisPer AS float) ELSE 1 END, @Stellen),
+        ListenVk = ROUND((ISNULL((SELECT CASE WHEN ISNULL(a.VKListe, 0) <> 0 THEN a.VKListe ELSE a.Brutto END FROM Artikel a WHERE a.Nummer = ArtikelUGS.Nummer), ISNULL(ListenVk, 0))
+             + CASE WHEN @IN_MitKupferZuschlag = 1 THEN ISNULL((SELECT a.CU_Gewicht FROM Artikel a WHERE a.Nummer = ArtikelUGS.Nummer), 0) * ISNULL(@IN_Kupferpreis, 0) / 100 ELSE 0 END) * @Faktor
+             / CASE WHEN @IN_PreisPerBeruecksichtigen = 1 AND ISNULL(CAST(PreisPer AS float), 0) > 0 THEN CAST(PreisPer AS float) ELSE 1 END, @Stellen)
+    WHERE ProgID = @IN_ProgID
+    UPDATE ArtikelUGS SET VKMulti = 1 + ISNULL(ZuschlagVk, 0) / 100, VKMultiKleinteile = 1 + ISNULL(ZuschlagVKKleinteile, 0) / 100
+    WHERE ProgID = @IN_ProgID
+END
+GO
+
+-- 102 Bestellungen_DatenCheck (DiverseFunktionen.TabellenDatenChecken): brings the order heads' state
+-- flags in line with their lines: goods received once every line has come, delivery overdue while
+-- goods are outstanding past the delivery date of an open order.
+CREATE PROCEDURE [dbo].[Bestellungen_DatenCheck]
+AS
+BEGIN
+    SET NOCOUNT ON
+    UPDATE BestellKopf SET Ware_Eingegangen = CASE WHEN EXISTS (SELECT 1 FROM BestellElemente e WHERE e.KopfNummer = BestellKopf.Nummer)
+        AND NOT EXISTS (SELECT 1 FROM BestellElemente e WHERE e.KopfNummer = BestellKopf.Nummer AND e.Ware_Gekommen = 0) THEN 1 ELSE 0 END
+    UPDATE BestellKopf SET Lieferung_Ueberfaellig = CASE WHEN Ware_Eingegangen = 0 AND Abgeschlossen = 0 AND LieferDatum < GETDATE() THEN 1 ELSE 0 END
+END
+GO
+GO
+-- The till's receipts and lines as the customer information reads them (KISConnect in 050 and 103: a customer's
+-- receipts, their amount Menge * VK, the article filter by HKZ and BestellNr); the till itself keeps them in the
+-- LiBraS database (database/Belletra.sql), these are the columns KIS asks of them.
+IF OBJECT_ID(N'dbo.KassenBelege') IS NULL
+CREATE TABLE [dbo].[KassenBelege] (
+    [KassenNr] INT NOT NULL, [BelegNr] INT NOT NULL, [Datum] DATETIME NULL, [AdrGruppe] TINYINT NULL, [AdrNummer] INT NULL,
+    [ZahlungsBetrag] FLOAT NULL, [Geparkt] BIT NULL, [Storno] BIT NULL,
+    CONSTRAINT [PK_KassenBelege] PRIMARY KEY ([KassenNr], [BelegNr]))
+GO
+IF OBJECT_ID(N'dbo.KassenVorgänge') IS NULL
+CREATE TABLE [dbo].[KassenVorgänge] (
+    [KassenNr] INT NOT NULL, [BelegNr] INT NOT NULL, [LfdNummer] INT NOT NULL, [VorgangsArt] INT NULL, [HKZ] NVARCHAR(4) NULL,
+    [BestellNr] NVARCHAR(30) NULL, [Menge] FLOAT NULL, [VK] FLOAT NULL, [Gesamt] FLOAT NULL,
+    CONSTRAINT [PK_KassenVorgänge] PRIMARY KEY ([KassenNr], [BelegNr], [LfdNummer]))
+GO
+-- IS_GetKasseJahresUmsatz (KISConnect.GetKasseJahresUmsatz in 050, the cash node of the KIS tree in 103): the cash
+-- sales (Menge * VK of the lines, as KISConnect counts a receipt) of the customer's receipts that are neither parked
+-- nor cancelled; with @IN_NurAktuellesJahr those of this year, with @IN_DatumVonBisEingrenzen those from @IN_DatumVon
+-- to @IN_DatumBis.
+CREATE PROCEDURE [dbo].[IS_GetKasseJahresUmsatz] @IN_Gruppe INT, @IN_KundenNummer INT, @IN_NurAktuellesJahr BIT = 0,
+    @IN_DatumVonBisEingrenzen BIT = 0, @IN_DatumVon DATETIME = NULL, @IN_DatumBis DATETIME = NULL
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT ISNULL(SUM(ISNULL(v.Menge, 0) * ISNULL(v.VK, 0)), 0)
+    FROM KassenVorgänge v JOIN KassenBelege b ON b.KassenNr = v.KassenNr AND b.BelegNr = v.BelegNr
+    WHERE b.AdrGruppe = @IN_Gruppe AND b.AdrNummer = @IN_KundenNummer AND ISNULL(b.Geparkt, 0) = 0 AND ISNULL(b.Storno, 0) = 0
+      AND (@IN_NurAktuellesJahr = 0 OR YEAR(b.Datum) = YEAR(GETDATE()))
+      AND (@IN_DatumVonBisEingrenzen = 0 OR (b.Datum >= @IN_DatumVon AND b.Datum <= @IN_DatumBis))
+END
+GO
+
+-- A new line in an article bundle (clsDaten_ArtikelMakros.Insert): at @IN_ZeilenNummer (the lines
+-- from there move down one), or after the last line when it is 0 or beyond; the line carries the
+-- article's dealer (Haendler). @Out_ZeilenNummer: the new line's number.
+CREATE PROCEDURE [dbo].[ArtikelMakro_ZeileEinfügen] @IN_HKZ varchar(4), @IN_MakroNummer varchar(15), @IN_ArtikelHKZ varchar(4) = '',
+    @IN_ZeilenNummer int = 0, @Out_ZeilenNummer int OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Letzte int
+    SELECT @Letzte = ISNULL(MAX(ZeilenNummer), 0) FROM ArtikelMakros WHERE HKZ = @IN_HKZ AND MakroNummer = @IN_MakroNummer
+    IF ISNULL(@IN_ZeilenNummer, 0) <= 0 OR @IN_ZeilenNummer > @Letzte
+        SET @Out_ZeilenNummer = @Letzte + 1
+    ELSE
+    BEGIN
+        SET @Out_ZeilenNummer = @IN_ZeilenNummer
+        UPDATE ArtikelMakros SET ZeilenNummer = ZeilenNummer + 1
+        WHERE HKZ = @IN_HKZ AND MakroNummer = @IN_MakroNummer AND ZeilenNummer >= @IN_ZeilenNummer
+    END
+    INSERT INTO ArtikelMakros (HKZ, MakroNummer, ZeilenNummer, Haendler, Menge)
+    VALUES (@IN_HKZ, @IN_MakroNummer, @Out_ZeilenNummer, @IN_ArtikelHKZ, 1)
+END
+GO
+-- Saves the dealer's article bundles (@IN_MakroNummer, '*': all) as articles with sub-articles
+-- (Artikel_H_ndler, "Makros -> Unterartikel"): the bundle number becomes the order number of a main
+-- article (made when missing, with the bundle's name), its article lines its sub-article list.
+CREATE PROCEDURE [dbo].[Artikel_MakroAlsUnterArtikel] @IN_HKZ varchar(4), @IN_MakroNummer varchar(15) = '*'
+AS
+BEGIN
+    SET NOCOUNT ON
+    INSERT INTO Artikel (HKZ, BestellNr, Text1, AnlageDatum, Gelöscht)
+    SELECT k.HKZ, k.MakroNummer, k.Bezeichnung, GETDATE(), 0 FROM ArtikelMakro_Kopf k
+    WHERE k.HKZ = @IN_HKZ AND (@IN_MakroNummer = '*' OR k.MakroNummer = @IN_MakroNummer)
+      AND NOT EXISTS (SELECT 1 FROM Artikel a WHERE a.HKZ = k.HKZ AND a.BestellNr = k.MakroNummer)
+    DELETE FROM Artikel_UnterArtikel WHERE HauptHKZ = @IN_HKZ
+      AND HauptBestellNr IN (SELECT MakroNummer FROM ArtikelMakro_Kopf WHERE HKZ = @IN_HKZ AND (@IN_MakroNummer = '*' OR MakroNummer = @IN_MakroNummer))
+    INSERT INTO Artikel_UnterArtikel (HauptHKZ, HauptBestellNr, LfdNr, UnterHKZ, UnterBestellNr, Menge, Steuerung)
+    SELECT m.HKZ, m.MakroNummer, m.ZeilenNummer, CASE WHEN ISNULL(m.Haendler, '') = '' THEN m.HKZ ELSE m.Haendler END, m.ArtikelNr, ISNULL(m.Menge, 1), 0
+    FROM ArtikelMakros m INNER JOIN ArtikelMakro_Kopf k ON k.HKZ = m.HKZ AND k.MakroNummer = m.MakroNummer
+    WHERE m.HKZ = @IN_HKZ AND (@IN_MakroNummer = '*' OR m.MakroNummer = @IN_MakroNummer) AND ISNULL(m.ArtikelNr, '') <> ''
+END
+GO
+-- The customer's own sales prices for a small order's articles (054 UGS_Kalkulation_Adressen):
+-- the workstation's article rows (ArtikelUGS) get the purchase price times the address's
+-- calculation factor (Adressen.VKKalkulationsFaktor) as list price; without a factor they stay.
+CREATE PROCEDURE [dbo].[Artikel_VK_NachWarengruppen] @AdrNummer int, @AdrGruppe int, @ProgID nvarchar(20)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Faktor float
+    SELECT @Faktor = ISNULL(VKKalkulationsFaktor, 0) FROM Adressen WHERE Nummer = @AdrNummer AND Gruppe = @AdrGruppe
+    IF ISNULL(@Faktor, 0) = 0 RETURN
+    UPDATE ArtikelUGS SET ListenVk = ROUND(ISNULL(EK, 0) * @Faktor, 2)
+    WHERE ProgID = @ProgID AND ISNULL(EK, 0) <> 0 AND ISNULL(Manueller_VK, 0) = 0 AND ISNULL(VomWarenkorb, 0) = 0
+END
+GO
+-- The articles of the article lists (004 Artikel_Drucken_Listen): the dealer ('*': all), the field
+-- @EingrenzenNach from @Von to @Bis ('*': open), the VAT rate ('*': all), only fixed-price ones, only
+-- those whose purchase price isn't below the list price (@EKKontrolle), only those created / moved /
+-- changed / repriced (@BewegungsArt 1-4) from @VonDatum to @BisDatum, with the stock data of store
+-- @LagerNummer (-1: none), sorted by @SortierenNach. @MitEK, @MitBild and @UeberDruckstapel choose
+-- what the form prints, not which articles.
+CREATE PROCEDURE [dbo].[Artikel_Druckaufbereiten] @ProgID nvarchar(50), @HKZ nvarchar(10) = N'*', @Von nvarchar(50) = N'*', @Bis nvarchar(50) = N'*',
+    @Mwst nvarchar(10) = N'*', @NurFestpreisArtikel bit = 0, @EingrenzenNach nvarchar(50) = N'Bestellnr', @SortierenNach nvarchar(50) = N'Bestellnr',
+    @Absteigend bit = 0, @EKKontrolle bit = 0, @MitEK bit = 1, @MitBild bit = 1, @UeberDruckstapel bit = 0, @LagerNummer int = -1,
+    @BewegungsArt int = 0, @VonDatum datetime = '19000101', @BisDatum datetime = '21001231'
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Feld nvarchar(50) = REPLACE(REPLACE(LTRIM(RTRIM(ISNULL(@EingrenzenNach, N''))), N'[', N''), N']', N''),
+            @Sort nvarchar(50) = REPLACE(REPLACE(LTRIM(RTRIM(ISNULL(@SortierenNach, N''))), N'[', N''), N']', N''), @sql nvarchar(max)
+    IF @Feld NOT IN (N'Bestellnr', N'ArtikelNummer', N'Matchcode', N'Text1', N'HauptWarenGruppe', N'RabattGr', N'EuroArtikelNr', N'HerstellerNr', N'Lagerfach Nr')
+        SET @Feld = N'Bestellnr'
+    IF @Sort NOT IN (N'Bestellnr', N'ArtikelNummer', N'Matchcode', N'Text1', N'HauptWarenGruppe', N'RabattGr', N'EuroArtikelNr', N'HerstellerNr', N'Lagerfach Nr', N'HKZ')
+        SET @Sort = N'Bestellnr'
+    SET @Feld = CASE WHEN @Feld = N'Lagerfach Nr' THEN N'k.[Lagerfach Nr]' ELSE N'a.' + @Feld END
+    SET @Sort = CASE WHEN @Sort = N'Lagerfach Nr' THEN N'k.[Lagerfach Nr]' ELSE N'a.' + @Sort END
+    SET @sql = N'SELECT a.*, k.Lagernummer, k.[Lagerfach Nr], k.[Min Bestand], k.[Max Bestand], k.[Opt Bestand], k.Lagerbestand, k.Inventurbestand'
+        + N' FROM Artikel a LEFT JOIN LagerKopf k ON k.ArtikelIdent = a.Nummer AND k.Lagernummer = @Lager AND ISNULL(k.Gelöscht, 0) = 0'
+        + N' WHERE ISNULL(a.Gelöscht, 0) = 0 AND (@H = N''*'' OR a.HKZ = @H) AND (@V = N''*'' OR ' + @Feld + N' >= @V) AND (@B = N''*'' OR ' + @Feld + N' <= @B)'
+        + N' AND (@M = N''*'' OR a.Mwst = @M) AND (@Fest = 0 OR ISNULL(a.VKListeFest, 0) = 1) AND (@Lager = -1 OR k.LagerArtikelIdent IS NOT NULL)'
+        + N' AND (@EKK = 0 OR ISNULL(a.EK, 0) >= ISNULL(NULLIF(a.VKListe, 0), a.Brutto))'
+        + N' AND (@Art NOT IN (1, 2, 3, 4) OR (CASE @Art WHEN 1 THEN a.AnlageDatum WHEN 2 THEN a.BewegungsDatum WHEN 3 THEN a.AenderungsDatum ELSE a.PreisAenderungsDatum END) BETWEEN @VD AND @BD)'
+        + N' ORDER BY ' + @Sort + CASE WHEN @Absteigend = 1 THEN N' DESC' ELSE N'' END + N', a.HKZ, a.BestellNr'
+    DECLARE @H nvarchar(10) = CASE WHEN LTRIM(RTRIM(ISNULL(@HKZ, N''))) IN (N'', N'*') THEN N'*' ELSE @HKZ END,
+            @V nvarchar(50) = CASE WHEN LTRIM(RTRIM(ISNULL(@Von, N''))) IN (N'', N'*') THEN N'*' ELSE @Von END,
+            @B nvarchar(50) = CASE WHEN LTRIM(RTRIM(ISNULL(@Bis, N''))) IN (N'', N'*') THEN N'*' ELSE @Bis END,
+            @M nvarchar(10) = CASE WHEN LTRIM(RTRIM(ISNULL(@Mwst, N''))) IN (N'', N'*') THEN N'*' ELSE @Mwst END
+    EXEC sp_executesql @sql, N'@H nvarchar(10), @V nvarchar(50), @B nvarchar(50), @M nvarchar(10), @Fest bit, @Lager int, @EKK bit, @Art int, @VD datetime, @BD datetime',
+        @H = @H, @V = @V, @B = @B, @M = @M, @Fest = @NurFestpreisArtikel, @Lager = @LagerNummer, @EKK = @EKKontrolle, @Art = @BewegungsArt, @VD = @VonDatum, @BD = @BisDatum
+END
+GO
+-- ZeitErf_Import (002 ZeitErfImport): one imported time of employee @AdrNr. Its result tells the import what was
+-- wrong (1 Art not P/R/W, 2 unknown cost centre, 3 no hourly wage, 4 no hours) or 0 when the time was booked,
+-- and handed to the cost control when @bitIsKostenUeberwachung is set. A Digi time brings hours and cost centre only.
+CREATE PROCEDURE [dbo].[ZeitErf_Import] @DigiZeit bit = 0, @dblStunden float = 0, @strKST varchar(50) = '', @strArt varchar(1) = NULL,
+    @dblPause float = 0, @strLohnart varchar(50) = NULL, @strErfasser nvarchar(50) = NULL, @dblAktRüstzeit float = 0,
+    @strProjektNr varchar(50) = NULL, @AdrNr int, @AdrGr int = 4, @Datum datetime, @Von datetime = NULL, @Bis datetime = NULL,
+    @strBemerkung nvarchar(max) = NULL, @strArbeitszeit nvarchar(50) = NULL, @strMulti float = 0, @bitIsKostenUeberwachung bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Lohn float = NULL, @SatzID int, @Multi float = CASE WHEN ISNULL(@strMulti, 0) > 0 THEN @strMulti ELSE 1 END
+    IF @DigiZeit = 0 AND ISNULL(@strArt, '') NOT IN ('P', 'R', 'W') BEGIN SELECT 1 AS Ergebnis RETURN END
+    IF NOT EXISTS (SELECT KostenStelle FROM Kostenstellen WHERE KostenStelle = @strKST) BEGIN SELECT 2 AS Ergebnis RETURN END
+    SELECT @Lohn = LohnkostenProStunde FROM Adressen WHERE Gruppe = @AdrGr AND Nummer = @AdrNr
+    IF ISNULL(@Lohn, 0) <= 0 BEGIN SELECT 3 AS Ergebnis RETURN END
+    IF ISNULL(@dblStunden, 0) <= 0 BEGIN SELECT 4 AS Ergebnis RETURN END
+    INSERT INTO ZF_Personal_Zeiten (AdrGruppe, AdrNummer, BuchungsDatum, Art, ProjektNr, Von, Bis, Pause, Menge, Multi, LohnkostenEinzel,
+        Kostenstelle, Lohnart, Bemerkung, Erfasser, Typ, ZeitErfSonderTypen)
+    VALUES (@AdrGr, @AdrNr, CONVERT(datetime, CONVERT(date, @Datum)), @strArt, @strProjektNr, @Von, @Bis, @dblPause, @dblStunden, @Multi, @Lohn,
+        @strKST, @strLohnart, @strBemerkung, @strErfasser, 0, 0)
+    SET @SatzID = SCOPE_IDENTITY()
+    IF @bitIsKostenUeberwachung = 1 AND @strArt IN ('P', 'R')
+    BEGIN
+        DECLARE @Preis float = @Lohn * @Multi, @Tag datetime = CONVERT(datetime, CONVERT(date, @Datum))
+        EXEC ZeitErf_KostenUeberwachungBuchen 0, @SatzID, @strArt, @strProjektNr, @strKST, @dblStunden, @strBemerkung, @AdrNr, @Tag, 0, @Preis, @Preis
+    END
+    SELECT 0 AS Ergebnis
+END
+GO
+-- ZeitErf_Rüstzeit (002 ZeitErfImport): the set-up hours of an import day as a time of the employee, without a project.
+CREATE PROCEDURE [dbo].[ZeitErf_Rüstzeit] @AdrNr int, @AdrGr int = 4, @RuestDatum datetime, @Stunden float, @Bermerkung nvarchar(max) = NULL,
+    @KST varchar(50) = NULL, @LA int = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    INSERT INTO ZF_Personal_Zeiten (AdrGruppe, AdrNummer, BuchungsDatum, Menge, Multi, LohnkostenEinzel, Kostenstelle, Lohnart, Bemerkung, Typ, ZeitErfSonderTypen)
+    SELECT @AdrGr, @AdrNr, CONVERT(datetime, CONVERT(date, @RuestDatum)), @Stunden, 1, LohnkostenProStunde, @KST, CAST(@LA AS varchar(50)), @Bermerkung, 0, 0
+    FROM Adressen WHERE Gruppe = @AdrGr AND Nummer = @AdrNr
+END
+GO
+-- Print lists of the time recording (002 ZFDruckProvider); the columns are those of the list samples there,
+-- days as 'Di 10.03.2026', hours as '3,75 h'.
+CREATE PROCEDURE [dbo].[ZeitErf_Druck_StundenListe_Kurz] @Nummer int, @Von datetime, @Bis datetime
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT FORMAT(BuchungsDatum, 'ddd dd.MM.yyyy', 'de-DE') AS Datum, FORMAT(SUM(ISNULL(Menge, 0)), 'N2', 'de-DE') + ' h' AS Stunden,
+        MAX(ISNULL(Bemerkung, '')) AS Bemerkung
+    FROM ZF_Personal_Zeiten WHERE AdrGruppe = 4 AND AdrNummer = @Nummer AND BuchungsDatum >= @Von AND BuchungsDatum < DATEADD(day, 1, @Bis)
+    GROUP BY BuchungsDatum ORDER BY BuchungsDatum
+END
+GO
+CREATE PROCEDURE [dbo].[ZeitErf_Druck_KostenstellenListe] @Nummer int, @Von datetime, @Bis datetime
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT Z.Kostenstelle + ISNULL(' - ' + K.Bezeichnung, '') AS KST, FORMAT(Z.BuchungsDatum, 'ddd dd.MM.yyyy', 'de-DE') AS Datum,
+        ISNULL(FORMAT(Z.Von, 'HH:mm') + ' - ' + FORMAT(Z.Bis, 'HH:mm'), '') AS VonBis, FORMAT(ISNULL(Z.Menge, 0), 'N2', 'de-DE') + ' h' AS Stunden,
+        ISNULL(Z.Bemerkung, '') AS Bemerkung
+    FROM ZF_Personal_Zeiten Z LEFT JOIN Kostenstellen K ON K.KostenStelle = Z.Kostenstelle
+    WHERE Z.AdrGruppe = 4 AND Z.AdrNummer = @Nummer AND Z.BuchungsDatum >= @Von AND Z.BuchungsDatum < DATEADD(day, 1, @Bis)
+        AND Z.Kostenstelle IN (SELECT KostenStelle FROM #TmpKostenstellenlisteDruck)
+    ORDER BY Z.Kostenstelle, Z.BuchungsDatum, Z.Von
+END
+GO
+CREATE PROCEDURE [dbo].[ZeitErf_Druck_KostenstellenListeKST] @Von datetime, @Bis datetime
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT Z.Kostenstelle + ISNULL(' - ' + K.Bezeichnung, '') AS KST, M.Name AS Monteur, FORMAT(Z.BuchungsDatum, 'ddd dd.MM.yyyy', 'de-DE') AS Datum,
+        ISNULL(FORMAT(Z.Von, 'HH:mm') + ' - ' + FORMAT(Z.Bis, 'HH:mm'), '') AS VonBis, FORMAT(ISNULL(Z.Menge, 0), 'N2', 'de-DE') + ' h' AS Stunden
+    FROM ZF_Personal_Zeiten Z JOIN #TmpMontListeDruck M ON M.Nummer = Z.AdrNummer LEFT JOIN Kostenstellen K ON K.KostenStelle = Z.Kostenstelle
+    WHERE Z.AdrGruppe = 4 AND Z.BuchungsDatum >= @Von AND Z.BuchungsDatum < DATEADD(day, 1, @Bis)
+        AND Z.Kostenstelle IN (SELECT KostenStelle FROM #TmpKSTListeDruck)
+    ORDER BY Z.Kostenstelle, M.Name, Z.BuchungsDatum, Z.Von
+END
+GO
+CREATE PROCEDURE [dbo].[ZeitErf_Druck_LohnartlListe] @Nummer int, @Von datetime, @Bis datetime
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT Z.Lohnart + ISNULL(' - ' + L.Bezeichnung, '') AS LArt, FORMAT(Z.BuchungsDatum, 'ddd dd.MM.yyyy', 'de-DE') AS Datum,
+        ISNULL(FORMAT(Z.Von, 'HH:mm') + ' - ' + FORMAT(Z.Bis, 'HH:mm'), '') AS VonBis, FORMAT(ISNULL(Z.Menge, 0), 'N2', 'de-DE') + ' h' AS Stunden
+    FROM ZF_Personal_Zeiten Z LEFT JOIN ZF_Lohnarten L ON CAST(L.Lohnartnummer AS varchar(50)) = Z.Lohnart
+    WHERE Z.AdrGruppe = 4 AND Z.AdrNummer = @Nummer AND Z.BuchungsDatum >= @Von AND Z.BuchungsDatum < DATEADD(day, 1, @Bis)
+        AND Z.Lohnart IN (SELECT Lohnart FROM #TmpLohnartlisteDruck)
+    ORDER BY Z.Lohnart, Z.BuchungsDatum, Z.Von
+END
+GO
+-- The times booked on a project or order, sorted by name and day (@Sortierung 0) or day and name (1).
+CREATE PROCEDURE [dbo].[ZeitErf_Druck_ProjektListe_Kurz] @ProjNr varchar(50), @Sortierung int = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT ISNULL(A.Name1, A.SuchName) AS Name, ISNULL(FORMAT(Z.Von, 'HH:mm') + ' - ' + FORMAT(Z.Bis, 'HH:mm'), '') AS VonBis,
+        FORMAT(Z.BuchungsDatum, 'ddd dd.MM.yyyy', 'de-DE') AS Datum, FORMAT(ISNULL(Z.Menge, 0), 'N2', 'de-DE') + ' h' AS Stunden
+    FROM ZF_Personal_Zeiten Z LEFT JOIN Adressen A ON A.Gruppe = Z.AdrGruppe AND A.Nummer = Z.AdrNummer
+    WHERE Z.ProjektNr = @ProjNr
+    ORDER BY CASE WHEN @Sortierung = 1 THEN '' ELSE ISNULL(A.Name1, A.SuchName) END, Z.BuchungsDatum, ISNULL(A.Name1, A.SuchName), Z.Von
+END
+GO
+CREATE PROCEDURE [dbo].[ZeitErf_Druck_ProjektListe_Lang] @ProjNr varchar(50), @Sortierung int = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT ISNULL(A.Name1, A.SuchName) AS Name, FORMAT(Z.BuchungsDatum, 'ddd dd.MM.yyyy', 'de-DE') AS Datum,
+        FORMAT(ISNULL(Z.Menge, 0), 'N2', 'de-DE') + ' h' AS Stunden, ISNULL(Z.Kostenstelle + ISNULL(' - ' + K.Bezeichnung, ''), '') AS KST,
+        ISNULL(Z.Lohnart + ISNULL(' - ' + L.Bezeichnung, ''), '') AS LArt, ISNULL(Z.Bemerkung, '') AS Bemerkung
+    FROM ZF_Personal_Zeiten Z LEFT JOIN Adressen A ON A.Gruppe = Z.AdrGruppe AND A.Nummer = Z.AdrNummer
+        LEFT JOIN Kostenstellen K ON K.KostenStelle = Z.Kostenstelle LEFT JOIN ZF_Lohnarten L ON CAST(L.Lohnartnummer AS varchar(50)) = Z.Lohnart
+    WHERE Z.ProjektNr = @ProjNr
+    ORDER BY CASE WHEN @Sortierung = 1 THEN '' ELSE ISNULL(A.Name1, A.SuchName) END, Z.BuchungsDatum, ISNULL(A.Name1, A.SuchName), Z.Von
+END
+GO
+CREATE PROCEDURE [dbo].[ZeitErf_Druck_Ausloeseliste_Details] @Nummer int, @Von datetime, @Bis datetime
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT FORMAT(P.BuchungsDatum, 'dd.MM.yyyy') AS Tag, FORMAT(ISNULL(P.Ausloese, 0), 'N2', 'de-DE') AS Ausloese,
+        ISNULL(P.Bemerkung, ISNULL(A.Bezeichnung, '')) AS Bemerkung
+    FROM ZF_Personal_Ausloese P LEFT JOIN ZeitErf_Ausloese A ON A.AusloeseID = P.AusloeseID
+    WHERE P.AdrGruppe = 4 AND P.AdrNummer = @Nummer AND P.BuchungsDatum >= @Von AND P.BuchungsDatum < DATEADD(day, 1, @Bis)
+    ORDER BY P.BuchungsDatum
+END
+GO
+-- The month closing @Monat ('MM/yyyy') of the employees in #TmpMonatsabschlussListeDruck, with the time off in lieu and
+-- the paid overtime booked in the month from @Von on.
+CREATE PROCEDURE [dbo].[ZeitErf_Druck_Monatsabschluss_Liste] @Monat varchar(7), @Von datetime
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Ende datetime = DATEADD(month, 1, @Von)
+    SELECT T.Name, FORMAT(ISNULL(M.UrlaubRest, 0), 'N2', 'de-DE') + ' h' AS RestUrlaub, FORMAT(ISNULL(M.KrankBisher, 0), 'N2', 'de-DE') + ' h' AS BishKrank,
+        FORMAT(ISNULL(M.ÜStdRest, 0), 'N2', 'de-DE') + ' h' AS FehlzÜStd,
+        FORMAT(ISNULL((SELECT SUM(Menge) FROM ZF_Personal_Zeiten Z WHERE Z.AdrGruppe = 4 AND Z.AdrNummer = T.AdrNr AND Z.ZA = 1
+            AND Z.BuchungsDatum >= @Von AND Z.BuchungsDatum < @Ende), 0), 'N2', 'de-DE') AS genZA,
+        FORMAT(ISNULL((SELECT SUM(Menge) FROM ZF_Personal_Zeiten Z WHERE Z.AdrGruppe = 4 AND Z.AdrNummer = T.AdrNr AND Z.ÜStdBezahlt = 1
+            AND Z.BuchungsDatum >= @Von AND Z.BuchungsDatum < @Ende), 0), 'N2', 'de-DE') AS bezÜStd,
+        FORMAT(0, 'N2', 'de-DE') AS manÜStd, FORMAT(ISNULL(M.UrlaubRest_Tag, 0), 'N1', 'de-DE') + ' T' AS RestUrlaubTage,
+        FORMAT(ISNULL(M.KrankBisher_Tag, 0), 'N1', 'de-DE') + ' T' AS BishKrankTage
+    FROM #TmpMonatsabschlussListeDruck T LEFT JOIN ZeitErf_Monatsabschluß M ON M.AdrNr = T.AdrNr AND M.AdrGrp = 4 AND M.Monat = @Monat
+    ORDER BY T.Name
+END
+GO
+
+-- The article prices of the price groups (read by 023/054 when an order has a price group; filled
+-- by Artikel_PreisKalkulieren, copied by 004's import).
+IF OBJECT_ID(N'dbo.ArtikelPreise') IS NULL
+CREATE TABLE [dbo].[ArtikelPreise] (
+    [ArtikelIdent] INT NOT NULL, [PreisGruppe] VARCHAR(255) NOT NULL, [Preis] FLOAT NULL, [BerechnetAm] DATETIME NULL,
+    PRIMARY KEY ([ArtikelIdent], [PreisGruppe]))
+GO
+-- The price group's prices of a dealer's articles (Artikel_RabWarPreisZusch, "Preisgruppe
+-- kalkulieren"): the group's base (KalkulationsArt 1 purchase price, 2 list price, 3 list price
+-- with the article's small-order multiplier) plus its margin (KalkulationsSpanne, a fraction),
+-- rounded to Rundung decimals (negative: tens, hundreds); a price that moves by no more than the
+-- group's tolerance (Tolleranz) stays.
+CREATE PROCEDURE [dbo].[Artikel_PreisKalkulieren] @HKZ varchar(4), @Preisgruppe varchar(255)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Art int, @Spanne float, @Rundung int, @Toleranz float
+    SELECT @Art = ISNULL(KalkulationsArt, 1), @Spanne = ISNULL(KalkulationsSpanne, 0), @Rundung = ISNULL(Rundung, 2), @Toleranz = ISNULL(Tolleranz, 0)
+    FROM PreisGruppen WHERE Nummer = @Preisgruppe
+    IF @Art IS NULL RETURN
+    CREATE TABLE #GrpPreis (ArtikelIdent int NOT NULL, Preis float NULL)
+    INSERT INTO #GrpPreis (ArtikelIdent, Preis)
+    SELECT a.Nummer, ROUND((CASE @Art WHEN 1 THEN ISNULL(a.EK, 0)
+                                      WHEN 3 THEN ISNULL(NULLIF(a.VKListe, 0), ISNULL(a.Brutto, 0)) * ISNULL(NULLIF(a.RegieZuschlagsMultiFest, 0), 1)
+                                      ELSE ISNULL(NULLIF(a.VKListe, 0), ISNULL(a.Brutto, 0)) END) * (1 + @Spanne), @Rundung)
+    FROM Artikel a WHERE a.HKZ = @HKZ AND ISNULL(a.Gelöscht, 0) = 0
+    DELETE FROM #GrpPreis WHERE ArtikelIdent IN (SELECT p.ArtikelIdent FROM ArtikelPreise p INNER JOIN #GrpPreis g ON g.ArtikelIdent = p.ArtikelIdent
+        WHERE p.PreisGruppe = @Preisgruppe AND ABS(ISNULL(p.Preis, 0) - ISNULL(g.Preis, 0)) <= @Toleranz AND @Toleranz > 0)
+    DELETE FROM ArtikelPreise WHERE PreisGruppe = @Preisgruppe AND ArtikelIdent IN (SELECT ArtikelIdent FROM #GrpPreis)
+    INSERT INTO ArtikelPreise (ArtikelIdent, PreisGruppe, Preis, BerechnetAm) SELECT ArtikelIdent, @Preisgruppe, Preis, GETDATE() FROM #GrpPreis
+    DROP TABLE #GrpPreis
+END
+GO
+-- ZeitErf_TOMTOMBuchungen: the columns 002 MobileZeiten and 039 ZeitErfVelbefenImport read and write besides the first ones.
+ALTER TABLE ZeitErf_TOMTOMBuchungen ADD Auswahl bit NOT NULL DEFAULT 1, Pause float NULL, Lohnart int NULL, Multi float NULL,
+    MonteurName nvarchar(255) NULL, KundenNr int NULL, Kunden_Gruppe int NULL, KundenGr int NULL, FahrzeugNr nvarchar(50) NULL,
+    AW float NULL, PosLat float NULL, PosLng float NULL, Typ int NULL, Tag float NULL, MobZeGUID nvarchar(100) NULL,
+    AusloeseID int NULL, ZeitErfSonderTypen int NULL
+GO
+-- ZeitErf_GetTOMTOMBuchungen (002 MobileZeiten): the received mobile times waiting to be booked, with the name of
+-- their project or order, the hours the employee has booked that day and whether his month is closed.
+CREATE PROCEDURE [dbo].[ZeitErf_GetTOMTOMBuchungen]
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT T.*, ISNULL(P.Bezeichnung, K.Bezeichnung) AS VorgangsName,
+        ISNULL((SELECT SUM(Z.Menge) FROM ZF_Personal_Zeiten Z WHERE Z.AdrGruppe = 4 AND Z.AdrNummer = T.MonteurNr
+            AND CONVERT(date, Z.BuchungsDatum) = CONVERT(date, T.Datum)), 0) AS TagesIstAZ,
+        CAST(CASE WHEN EXISTS (SELECT M.ID FROM ZeitErf_Monatsabschluß M WHERE M.AdrGrp = 4 AND M.AdrNr = T.MonteurNr
+            AND M.Monat = RIGHT('0' + CAST(MONTH(T.Datum) AS varchar(2)), 2) + '/' + CAST(YEAR(T.Datum) AS varchar(4))) THEN 1 ELSE 0 END AS bit) AS MonatsabschlussGebucht
+    FROM ZeitErf_TOMTOMBuchungen T LEFT JOIN Projekte P ON T.Art = 'P' AND P.ProjektNr = T.VorgangsNr
+        LEFT JOIN KleinteilKopf K ON T.Art <> 'P' AND K.Nummer = T.VorgangsNr
+    ORDER BY T.Datum, T.MonteurNr, T.ZeitVon
+END
+GO
+-- ZeitErf_ZeitenPrüfen (002 MobileZeiten): what stands against booking the received times (all, or only the selected
+-- ones for @Auswahl 1), one line (Beschreibung) per time and fault: no working-time model, month closed, no cost
+-- centre, overlap with a booked time.
+CREATE PROCEDURE [dbo].[ZeitErf_ZeitenPrüfen] @RechnerID nvarchar(100) = NULL, @Auswahl bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    CREATE TABLE #ZFPruefung (Datum datetime, MonteurNr int, Beschreibung nvarchar(500))
+    INSERT INTO #ZFPruefung SELECT T.Datum, T.MonteurNr, FORMAT(T.Datum, 'dd.MM.yyyy') + ' ' + ISNULL(T.MonteurName, CAST(T.MonteurNr AS varchar(10)))
+        + ': kein Arbeitszeitmodell zugeordnet'
+    FROM ZeitErf_TOMTOMBuchungen T WHERE (@Auswahl = 0 OR T.Auswahl = 1)
+        AND NOT EXISTS (SELECT S.ModellID FROM ZF_Personal_SollArbeitszeiten S WHERE S.AdrGruppe = 4 AND S.AdrNummer = T.MonteurNr)
+    INSERT INTO #ZFPruefung SELECT T.Datum, T.MonteurNr, FORMAT(T.Datum, 'dd.MM.yyyy') + ' ' + ISNULL(T.MonteurName, CAST(T.MonteurNr AS varchar(10)))
+        + ': Monatsabschluss bereits gebucht'
+    FROM ZeitErf_TOMTOMBuchungen T WHERE (@Auswahl = 0 OR T.Auswahl = 1)
+        AND EXISTS (SELECT M.ID FROM ZeitErf_Monatsabschluß M WHERE M.AdrGrp = 4 AND M.AdrNr = T.MonteurNr
+            AND M.Monat = RIGHT('0' + CAST(MONTH(T.Datum) AS varchar(2)), 2) + '/' + CAST(YEAR(T.Datum) AS varchar(4)))
+    INSERT INTO #ZFPruefung SELECT T.Datum, T.MonteurNr, FORMAT(T.Datum, 'dd.MM.yyyy') + ' ' + ISNULL(T.MonteurName, CAST(T.MonteurNr AS varchar(10)))
+        + ': keine Kostenstelle angegeben'
+    FROM ZeitErf_TOMTOMBuchungen T WHERE (@Auswahl = 0 OR T.Auswahl = 1) AND ISNULL(T.Kostenstelle, '') = ''
+    INSERT INTO #ZFPruefung SELECT T.Datum, T.MonteurNr, FORMAT(T.Datum, 'dd.MM.yyyy') + ' ' + ISNULL(T.MonteurName, CAST(T.MonteurNr AS varchar(10)))
+        + ': ' + FORMAT(T.ZeitVon, 'HH:mm') + ' - ' + FORMAT(T.ZeitBis, 'HH:mm') + ' überschneidet sich mit einer gebuchten Zeit'
+    FROM ZeitErf_TOMTOMBuchungen T WHERE (@Auswahl = 0 OR T.Auswahl = 1) AND T.ZeitVon IS NOT NULL AND T.ZeitBis IS NOT NULL
+        AND EXISTS (SELECT Z.SatzID FROM ZF_Personal_Zeiten Z WHERE Z.AdrGruppe = 4 AND Z.AdrNummer = T.MonteurNr
+            AND CONVERT(date, Z.BuchungsDatum) = CONVERT(date, T.Datum) AND Z.Von IS NOT NULL AND Z.Bis IS NOT NULL
+            AND CONVERT(varchar(5), Z.Von, 108) < CONVERT(varchar(5), T.ZeitBis, 108) AND CONVERT(varchar(5), Z.Bis, 108) > CONVERT(varchar(5), T.ZeitVon, 108))
+    SELECT Beschreibung FROM #ZFPruefung ORDER BY Datum, MonteurNr
+    DROP TABLE #ZFPruefung
+END
+GO
+-- ZeitErf_GetProjektadresse (039 Velbefen export): the building site of a project order, its object address
+-- (group 2) or else the customer's (21), with the customer's address as RechAdr; shaped like the order rows the
+-- export reads for Regie orders.
+CREATE PROCEDURE [dbo].[ZeitErf_GetProjektadresse] @AuftragNr varchar(10)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Gruppe int = 21
+    IF EXISTS (SELECT AuftragNr FROM Auftrag_Adr WHERE AuftragNr = @AuftragNr AND AuftragStatus = 0 AND Gruppe = 2) SET @Gruppe = 2
+    SELECT 'P' AS Art, A.AuftragNr AS Nummer, (SELECT TOP 1 Datum FROM Auftrag WHERE AuftragNr = @AuftragNr) AS Datum, A.Name1, A.Straße, A.PLZ, A.Ort,
+        ISNULL((SELECT TOP 1 K.Name1 + ', ' + K.Straße + ', ' + K.PLZ + ', ' + K.Ort FROM Auftrag_Adr K
+            WHERE K.AuftragNr = @AuftragNr AND K.AuftragStatus = 0 AND K.Gruppe = 21), '') AS RechAdr, 0 AS Übertragen
+    FROM Auftrag_Adr A WHERE A.AuftragNr = @AuftragNr AND A.AuftragStatus = 0 AND A.Gruppe = @Gruppe
+END
+GO
+
+-- ZeitErf_Druck_StundenListe_Lang (002 ZFDruckProvider): every day of the month of @Von (@CountOfDays days) with the
+-- employee's planned hours (his deviation of the day, else his week model; on a holiday that is not paid none, on a
+-- regional holiday switched on its hours) and the hours booked that day, then each of its times and allowances.
+CREATE PROCEDURE [dbo].[ZeitErf_Druck_StundenListe_Lang] @Nummer int, @Von datetime, @Bis datetime, @CountOfDays int,
+    @Neujahr datetime = NULL, @Karfreitag datetime = NULL, @Ostermontag datetime = NULL, @Maifeiertag datetime = NULL, @ChristiHimmelfahrt datetime = NULL, @Pfingstmontag datetime = NULL, @TagdDtEinheit datetime = NULL, @1Weihnachtstag datetime = NULL, @2Weihnachtstag datetime = NULL,
+    @HlDreiKoenigeIsFeiertag bit = 0, @HlDreiKoenige datetime = NULL, @HlDreiKoenigeStunden float = 0, @RosenmontagIsFeiertag bit = 0, @Rosenmontag datetime = NULL, @RosenmontagStunden float = 0, @FaschingsdienstagIsFeiertag bit = 0, @Faschingsdienstag datetime = NULL, @FaschingsdienstagStunden float = 0, @FronleichnamIsFeiertag bit = 0, @Fronleichnam datetime = NULL, @FronleichnamStunden float = 0, @MariaHimmelfahrtIsFeiertag bit = 0, @MariaHimmelfahrt datetime = NULL, @MariaHimmelfahrtStunden float = 0, @WeltkindertagIsFeiertag bit = 0, @Weltkindertag datetime = NULL, @WeltkindertagStunden float = 0, @ReformationstagIsFeiertag bit = 0, @Reformationstag datetime = NULL, @ReformationstagStunden float = 0, @AllerheiligenIsFeiertag bit = 0, @Allerheiligen datetime = NULL, @AllerheiligenStunden float = 0, @BußUndBettagIsFeiertag bit = 0, @BußUndBettag datetime = NULL, @BußUndBettagStunden float = 0, @HeiligabendIsFeiertag bit = 0, @Heiligabend datetime = NULL, @HeiligabendStunden float = 0, @SylvesterIsFeiertag bit = 0, @Sylvester datetime = NULL, @SylvesterStunden float = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    CREATE TABLE #ZFFeiertage (Datum datetime, Stunden float)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Neujahr)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Karfreitag)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Ostermontag)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Maifeiertag)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @ChristiHimmelfahrt)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Pfingstmontag)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @TagdDtEinheit)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @1Weihnachtstag)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @2Weihnachtstag)), 0)
+    IF @HlDreiKoenigeIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @HlDreiKoenige)), @HlDreiKoenigeStunden)
+    IF @RosenmontagIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Rosenmontag)), @RosenmontagStunden)
+    IF @FaschingsdienstagIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Faschingsdienstag)), @FaschingsdienstagStunden)
+    IF @FronleichnamIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Fronleichnam)), @FronleichnamStunden)
+    IF @MariaHimmelfahrtIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @MariaHimmelfahrt)), @MariaHimmelfahrtStunden)
+    IF @WeltkindertagIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Weltkindertag)), @WeltkindertagStunden)
+    IF @ReformationstagIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Reformationstag)), @ReformationstagStunden)
+    IF @AllerheiligenIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Allerheiligen)), @AllerheiligenStunden)
+    IF @BußUndBettagIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @BußUndBettag)), @BußUndBettagStunden)
+    IF @HeiligabendIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Heiligabend)), @HeiligabendStunden)
+    IF @SylvesterIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Sylvester)), @SylvesterStunden)
+    CREATE TABLE #ZFListe (Tag datetime, Nr int, Datum nvarchar(20), SollAZ nvarchar(20), IstAZ nvarchar(20), VonBis nvarchar(20), Stunden nvarchar(20),
+        Pause nvarchar(20), Auslöse nvarchar(20), Bemerkung nvarchar(max))
+    DECLARE @Tag datetime = DATEADD(day, 1 - DAY(@Von), CONVERT(datetime, CONVERT(date, @Von))), @i int = 0, @Soll float, @Ist float, @Modell int = 0
+    SELECT @Modell = ModellID FROM ZF_Personal_SollArbeitszeiten WHERE AdrGruppe = 4 AND AdrNummer = @Nummer
+    WHILE @i < @CountOfDays
+    BEGIN
+        SET @Soll = NULL
+        SELECT @Soll = Stunden FROM #ZFFeiertage WHERE Datum = @Tag
+        IF @Soll IS NULL AND EXISTS (SELECT TagesAbweichungID FROM ZeitErf_TagesAbweichung WHERE ObjID = @Nummer AND CONVERT(date, Datum) = CONVERT(date, @Tag))
+            SELECT @Soll = SUM(DATEDIFF(minute, Beginn, Ende) / 60.0 - ISNULL(Pause, 0)) FROM ZeitErf_TagesAbweichung
+            WHERE ObjID = @Nummer AND CONVERT(date, Datum) = CONVERT(date, @Tag) AND KategorieID = 1
+        ELSE IF @Soll IS NULL
+            SELECT @Soll = SUM(DATEDIFF(minute, Beginn, Ende) / 60.0 - ISNULL(Pause, 0)) FROM ZeitErf_WochenModell
+            WHERE WochenID = @Modell AND Wochentag = DATEDIFF(day, '19000101', @Tag) % 7 + 1 AND KategorieID = 1 AND ISNULL(Aktiviert, 1) = 1
+        SELECT @Ist = ISNULL(SUM(Menge), 0) FROM ZF_Personal_Zeiten WHERE AdrGruppe = 4 AND AdrNummer = @Nummer AND CONVERT(date, BuchungsDatum) = CONVERT(date, @Tag)
+        INSERT INTO #ZFListe SELECT @Tag, ROW_NUMBER() OVER (ORDER BY Von, SatzID), FORMAT(@Tag, 'ddd dd.MM.yyyy', 'de-DE'), FORMAT(ISNULL(@Soll, 0), 'N2', 'de-DE'),
+            FORMAT(@Ist, 'N2', 'de-DE'), ISNULL(FORMAT(Von, 'HH:mm') + ' - ' + FORMAT(Bis, 'HH:mm'), ''), FORMAT(ISNULL(Menge, 0), 'N2', 'de-DE'),
+            FORMAT(ISNULL(Pause, 0), 'N2', 'de-DE'), '', ISNULL(Bemerkung, '')
+        FROM ZF_Personal_Zeiten WHERE AdrGruppe = 4 AND AdrNummer = @Nummer AND CONVERT(date, BuchungsDatum) = CONVERT(date, @Tag)
+        INSERT INTO #ZFListe SELECT @Tag, 1000 + ID, FORMAT(@Tag, 'ddd dd.MM.yyyy', 'de-DE'), FORMAT(ISNULL(@Soll, 0), 'N2', 'de-DE'), FORMAT(@Ist, 'N2', 'de-DE'),
+            '', '', '', FORMAT(ISNULL(Ausloese, 0), 'N2', 'de-DE'), ISNULL(Bemerkung, '')
+        FROM ZF_Personal_Ausloese WHERE AdrGruppe = 4 AND AdrNummer = @Nummer AND CONVERT(date, BuchungsDatum) = CONVERT(date, @Tag)
+        IF NOT EXISTS (SELECT Nr FROM #ZFListe WHERE Tag = @Tag)
+            INSERT INTO #ZFListe VALUES (@Tag, 0, FORMAT(@Tag, 'ddd dd.MM.yyyy', 'de-DE'), FORMAT(ISNULL(@Soll, 0), 'N2', 'de-DE'), FORMAT(@Ist, 'N2', 'de-DE'), '', '', '', '', '')
+        SET @Tag = DATEADD(day, 1, @Tag)
+        SET @i = @i + 1
+    END
+    SELECT Datum, SollAZ, IstAZ, VonBis, Stunden, Pause, Auslöse, Bemerkung FROM #ZFListe ORDER BY Tag, Nr
+    DROP TABLE #ZFListe
+    DROP TABLE #ZFFeiertage
+END
+GO
+
+-- ZeitErf_AZModellLikeVorbe (039 ZeitErfVelbefenAZModellCollection): the working times of model @WochenID
+-- (ZeitErf_Arbeitszeiten) in the export's shape: per day begin, end ('HH:mm') and break, and its surcharge zones
+-- 1 to 4 (the overtime windows Ü1 to Ü4, with their surcharge in percent); zones 5 and 6 stay empty.
+CREATE PROCEDURE [dbo].[ZeitErf_AZModellLikeVorbe] @WochenID int
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT TOP 1 FORMAT(Mo_Beginn, 'HH:mm') AS MoBeg, FORMAT(Mo_Ende, 'HH:mm') AS MoEnd, FORMAT(ISNULL(Mo_Pause, 0), 'N2', 'de-DE') AS MoPau,
+        FORMAT(Ü1_Mo_Beginn, 'HH:mm') AS Mo1B, FORMAT(Ü1_Mo_Ende, 'HH:mm') AS Mo1E, CAST(ROUND((ISNULL(Ü1_Multi, 1) - 1) * 100, 0) AS int) AS Mo1P, FORMAT(Ü2_Mo_Beginn, 'HH:mm') AS Mo2B, FORMAT(Ü2_Mo_Ende, 'HH:mm') AS Mo2E, CAST(ROUND((ISNULL(Ü2_Multi, 1) - 1) * 100, 0) AS int) AS Mo2P, FORMAT(Ü3_Mo_Beginn, 'HH:mm') AS Mo3B, FORMAT(Ü3_Mo_Ende, 'HH:mm') AS Mo3E, CAST(ROUND((ISNULL(Ü3_Multi, 1) - 1) * 100, 0) AS int) AS Mo3P, FORMAT(Ü4_Mo_Beginn, 'HH:mm') AS Mo4B, FORMAT(Ü4_Mo_Ende, 'HH:mm') AS Mo4E, CAST(ROUND((ISNULL(Ü4_Multi, 1) - 1) * 100, 0) AS int) AS Mo4P, NULL AS Mo5B, NULL AS Mo5E, 0 AS Mo5P, NULL AS Mo6B, NULL AS Mo6E, 0 AS Mo6P,
+        FORMAT(Di_Beginn, 'HH:mm') AS DiBeg, FORMAT(Di_Ende, 'HH:mm') AS DiEnd, FORMAT(ISNULL(Di_Pause, 0), 'N2', 'de-DE') AS DiPau,
+        FORMAT(Ü1_Di_Beginn, 'HH:mm') AS Di1B, FORMAT(Ü1_Di_Ende, 'HH:mm') AS Di1E, CAST(ROUND((ISNULL(Ü1_Multi, 1) - 1) * 100, 0) AS int) AS Di1P, FORMAT(Ü2_Di_Beginn, 'HH:mm') AS Di2B, FORMAT(Ü2_Di_Ende, 'HH:mm') AS Di2E, CAST(ROUND((ISNULL(Ü2_Multi, 1) - 1) * 100, 0) AS int) AS Di2P, FORMAT(Ü3_Di_Beginn, 'HH:mm') AS Di3B, FORMAT(Ü3_Di_Ende, 'HH:mm') AS Di3E, CAST(ROUND((ISNULL(Ü3_Multi, 1) - 1) * 100, 0) AS int) AS Di3P, FORMAT(Ü4_Di_Beginn, 'HH:mm') AS Di4B, FORMAT(Ü4_Di_Ende, 'HH:mm') AS Di4E, CAST(ROUND((ISNULL(Ü4_Multi, 1) - 1) * 100, 0) AS int) AS Di4P, NULL AS Di5B, NULL AS Di5E, 0 AS Di5P, NULL AS Di6B, NULL AS Di6E, 0 AS Di6P,
+        FORMAT(Mi_Beginn, 'HH:mm') AS MiBeg, FORMAT(Mi_Ende, 'HH:mm') AS MiEnd, FORMAT(ISNULL(Mi_Pause, 0), 'N2', 'de-DE') AS MiPau,
+        FORMAT(Ü1_Mi_Beginn, 'HH:mm') AS Mi1B, FORMAT(Ü1_Mi_Ende, 'HH:mm') AS Mi1E, CAST(ROUND((ISNULL(Ü1_Multi, 1) - 1) * 100, 0) AS int) AS Mi1P, FORMAT(Ü2_Mi_Beginn, 'HH:mm') AS Mi2B, FORMAT(Ü2_Mi_Ende, 'HH:mm') AS Mi2E, CAST(ROUND((ISNULL(Ü2_Multi, 1) - 1) * 100, 0) AS int) AS Mi2P, FORMAT(Ü3_Mi_Beginn, 'HH:mm') AS Mi3B, FORMAT(Ü3_Mi_Ende, 'HH:mm') AS Mi3E, CAST(ROUND((ISNULL(Ü3_Multi, 1) - 1) * 100, 0) AS int) AS Mi3P, FORMAT(Ü4_Mi_Beginn, 'HH:mm') AS Mi4B, FORMAT(Ü4_Mi_Ende, 'HH:mm') AS Mi4E, CAST(ROUND((ISNULL(Ü4_Multi, 1) - 1) * 100, 0) AS int) AS Mi4P, NULL AS Mi5B, NULL AS Mi5E, 0 AS Mi5P, NULL AS Mi6B, NULL AS Mi6E, 0 AS Mi6P,
+        FORMAT(Do_Beginn, 'HH:mm') AS DoBeg, FORMAT(Do_Ende, 'HH:mm') AS DoEnd, FORMAT(ISNULL(Do_Pause, 0), 'N2', 'de-DE') AS DoPau,
+        FORMAT(Ü1_Do_Beginn, 'HH:mm') AS Do1B, FORMAT(Ü1_Do_Ende, 'HH:mm') AS Do1E, CAST(ROUND((ISNULL(Ü1_Multi, 1) - 1) * 100, 0) AS int) AS Do1P, FORMAT(Ü2_Do_Beginn, 'HH:mm') AS Do2B, FORMAT(Ü2_Do_Ende, 'HH:mm') AS Do2E, CAST(ROUND((ISNULL(Ü2_Multi, 1) - 1) * 100, 0) AS int) AS Do2P, FORMAT(Ü3_Do_Beginn, 'HH:mm') AS Do3B, FORMAT(Ü3_Do_Ende, 'HH:mm') AS Do3E, CAST(ROUND((ISNULL(Ü3_Multi, 1) - 1) * 100, 0) AS int) AS Do3P, FORMAT(Ü4_Do_Beginn, 'HH:mm') AS Do4B, FORMAT(Ü4_Do_Ende, 'HH:mm') AS Do4E, CAST(ROUND((ISNULL(Ü4_Multi, 1) - 1) * 100, 0) AS int) AS Do4P, NULL AS Do5B, NULL AS Do5E, 0 AS Do5P, NULL AS Do6B, NULL AS Do6E, 0 AS Do6P,
+        FORMAT(Fr_Beginn, 'HH:mm') AS FrBeg, FORMAT(Fr_Ende, 'HH:mm') AS FrEnd, FORMAT(ISNULL(Fr_Pause, 0), 'N2', 'de-DE') AS FrPau,
+        FORMAT(Ü1_Fr_Beginn, 'HH:mm') AS Fr1B, FORMAT(Ü1_Fr_Ende, 'HH:mm') AS Fr1E, CAST(ROUND((ISNULL(Ü1_Multi, 1) - 1) * 100, 0) AS int) AS Fr1P, FORMAT(Ü2_Fr_Beginn, 'HH:mm') AS Fr2B, FORMAT(Ü2_Fr_Ende, 'HH:mm') AS Fr2E, CAST(ROUND((ISNULL(Ü2_Multi, 1) - 1) * 100, 0) AS int) AS Fr2P, FORMAT(Ü3_Fr_Beginn, 'HH:mm') AS Fr3B, FORMAT(Ü3_Fr_Ende, 'HH:mm') AS Fr3E, CAST(ROUND((ISNULL(Ü3_Multi, 1) - 1) * 100, 0) AS int) AS Fr3P, FORMAT(Ü4_Fr_Beginn, 'HH:mm') AS Fr4B, FORMAT(Ü4_Fr_Ende, 'HH:mm') AS Fr4E, CAST(ROUND((ISNULL(Ü4_Multi, 1) - 1) * 100, 0) AS int) AS Fr4P, NULL AS Fr5B, NULL AS Fr5E, 0 AS Fr5P, NULL AS Fr6B, NULL AS Fr6E, 0 AS Fr6P,
+        FORMAT(Sa_Beginn, 'HH:mm') AS SaBeg, FORMAT(Sa_Ende, 'HH:mm') AS SaEnd, FORMAT(ISNULL(Sa_Pause, 0), 'N2', 'de-DE') AS SaPau,
+        FORMAT(Ü1_Sa_Beginn, 'HH:mm') AS Sa1B, FORMAT(Ü1_Sa_Ende, 'HH:mm') AS Sa1E, CAST(ROUND((ISNULL(Ü1_Multi, 1) - 1) * 100, 0) AS int) AS Sa1P, FORMAT(Ü2_Sa_Beginn, 'HH:mm') AS Sa2B, FORMAT(Ü2_Sa_Ende, 'HH:mm') AS Sa2E, CAST(ROUND((ISNULL(Ü2_Multi, 1) - 1) * 100, 0) AS int) AS Sa2P, FORMAT(Ü3_Sa_Beginn, 'HH:mm') AS Sa3B, FORMAT(Ü3_Sa_Ende, 'HH:mm') AS Sa3E, CAST(ROUND((ISNULL(Ü3_Multi, 1) - 1) * 100, 0) AS int) AS Sa3P, FORMAT(Ü4_Sa_Beginn, 'HH:mm') AS Sa4B, FORMAT(Ü4_Sa_Ende, 'HH:mm') AS Sa4E, CAST(ROUND((ISNULL(Ü4_Multi, 1) - 1) * 100, 0) AS int) AS Sa4P, NULL AS Sa5B, NULL AS Sa5E, 0 AS Sa5P, NULL AS Sa6B, NULL AS Sa6E, 0 AS Sa6P,
+        FORMAT(So_Beginn, 'HH:mm') AS SoBeg, FORMAT(So_Ende, 'HH:mm') AS SoEnd, FORMAT(ISNULL(So_Pause, 0), 'N2', 'de-DE') AS SoPau,
+        FORMAT(Ü1_So_Beginn, 'HH:mm') AS So1B, FORMAT(Ü1_So_Ende, 'HH:mm') AS So1E, CAST(ROUND((ISNULL(Ü1_Multi, 1) - 1) * 100, 0) AS int) AS So1P, FORMAT(Ü2_So_Beginn, 'HH:mm') AS So2B, FORMAT(Ü2_So_Ende, 'HH:mm') AS So2E, CAST(ROUND((ISNULL(Ü2_Multi, 1) - 1) * 100, 0) AS int) AS So2P, FORMAT(Ü3_So_Beginn, 'HH:mm') AS So3B, FORMAT(Ü3_So_Ende, 'HH:mm') AS So3E, CAST(ROUND((ISNULL(Ü3_Multi, 1) - 1) * 100, 0) AS int) AS So3P, FORMAT(Ü4_So_Beginn, 'HH:mm') AS So4B, FORMAT(Ü4_So_Ende, 'HH:mm') AS So4E, CAST(ROUND((ISNULL(Ü4_Multi, 1) - 1) * 100, 0) AS int) AS So4P, NULL AS So5B, NULL AS So5E, 0 AS So5P, NULL AS So6B, NULL AS So6E, 0 AS So6P
+    FROM ZeitErf_Arbeitszeiten WHERE FID_Modell = @WochenID ORDER BY ID
+END
+GO
+
+-- ZeitErf_Druck_Monatsabschluss_Detail (002 ZFDruckProvider): the head of the month closing print of employee
+-- @Nummer for @Von-@Bis: planned hours (as in the long hour list), booked hours, leave, sickness, time off in lieu
+-- and paid overtime, carried from the previous month's closing (else from the year's values), the overtime
+-- categories 1-6 with their mean factor, and the allowances.
+CREATE PROCEDURE [dbo].[ZeitErf_Druck_Monatsabschluss_Detail] @Nummer int, @Von datetime, @Bis datetime, @Monat varchar(7), @CountOfDays int,
+    @Neujahr datetime = NULL, @Karfreitag datetime = NULL, @Ostermontag datetime = NULL, @Maifeiertag datetime = NULL, @ChristiHimmelfahrt datetime = NULL, @Pfingstmontag datetime = NULL, @TagdDtEinheit datetime = NULL, @1Weihnachtstag datetime = NULL, @2Weihnachtstag datetime = NULL,
+    @HlDreiKoenigeIsFeiertag bit = 0, @HlDreiKoenige datetime = NULL, @HlDreiKoenigeStunden float = 0, @RosenmontagIsFeiertag bit = 0, @Rosenmontag datetime = NULL, @RosenmontagStunden float = 0, @FaschingsdienstagIsFeiertag bit = 0, @Faschingsdienstag datetime = NULL, @FaschingsdienstagStunden float = 0, @FronleichnamIsFeiertag bit = 0, @Fronleichnam datetime = NULL, @FronleichnamStunden float = 0, @MariaHimmelfahrtIsFeiertag bit = 0, @MariaHimmelfahrt datetime = NULL, @MariaHimmelfahrtStunden float = 0, @WeltkindertagIsFeiertag bit = 0, @Weltkindertag datetime = NULL, @WeltkindertagStunden float = 0, @ReformationstagIsFeiertag bit = 0, @Reformationstag datetime = NULL, @ReformationstagStunden float = 0, @AllerheiligenIsFeiertag bit = 0, @Allerheiligen datetime = NULL, @AllerheiligenStunden float = 0, @BußUndBettagIsFeiertag bit = 0, @BußUndBettag datetime = NULL, @BußUndBettagStunden float = 0, @HeiligabendIsFeiertag bit = 0, @Heiligabend datetime = NULL, @HeiligabendStunden float = 0, @SylvesterIsFeiertag bit = 0, @Sylvester datetime = NULL, @SylvesterStunden float = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    CREATE TABLE #ZFFeiertage (Datum datetime, Stunden float)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Neujahr)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Karfreitag)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Ostermontag)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Maifeiertag)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @ChristiHimmelfahrt)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Pfingstmontag)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @TagdDtEinheit)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @1Weihnachtstag)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @2Weihnachtstag)), 0)
+    IF @HlDreiKoenigeIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @HlDreiKoenige)), @HlDreiKoenigeStunden)
+    IF @RosenmontagIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Rosenmontag)), @RosenmontagStunden)
+    IF @FaschingsdienstagIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Faschingsdienstag)), @FaschingsdienstagStunden)
+    IF @FronleichnamIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Fronleichnam)), @FronleichnamStunden)
+    IF @MariaHimmelfahrtIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @MariaHimmelfahrt)), @MariaHimmelfahrtStunden)
+    IF @WeltkindertagIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Weltkindertag)), @WeltkindertagStunden)
+    IF @ReformationstagIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Reformationstag)), @ReformationstagStunden)
+    IF @AllerheiligenIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Allerheiligen)), @AllerheiligenStunden)
+    IF @BußUndBettagIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @BußUndBettag)), @BußUndBettagStunden)
+    IF @HeiligabendIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Heiligabend)), @HeiligabendStunden)
+    IF @SylvesterIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Sylvester)), @SylvesterStunden)
+    DECLARE @Tag datetime = CONVERT(datetime, CONVERT(date, @Von)), @Ende datetime = DATEADD(day, 1, CONVERT(datetime, CONVERT(date, @Bis)))
+    DECLARE @Modell int = 0, @Soll float = 0, @TagS float, @Tage int = 0, @TagSoll float = 0
+    SELECT @Modell = ModellID FROM ZF_Personal_SollArbeitszeiten WHERE AdrGruppe = 4 AND AdrNummer = @Nummer
+    WHILE @Tag < @Ende
+    BEGIN
+        SET @TagS = NULL
+        SELECT @TagS = Stunden FROM #ZFFeiertage WHERE Datum = @Tag
+        IF @TagS IS NULL AND EXISTS (SELECT TagesAbweichungID FROM ZeitErf_TagesAbweichung WHERE ObjID = @Nummer AND CONVERT(date, Datum) = CONVERT(date, @Tag))
+            SELECT @TagS = SUM(DATEDIFF(minute, Beginn, Ende) / 60.0 - ISNULL(Pause, 0)) FROM ZeitErf_TagesAbweichung
+            WHERE ObjID = @Nummer AND CONVERT(date, Datum) = CONVERT(date, @Tag) AND KategorieID = 1
+        ELSE IF @TagS IS NULL
+            SELECT @TagS = SUM(DATEDIFF(minute, Beginn, Ende) / 60.0 - ISNULL(Pause, 0)) FROM ZeitErf_WochenModell
+            WHERE WochenID = @Modell AND Wochentag = DATEDIFF(day, '19000101', @Tag) % 7 + 1 AND KategorieID = 1 AND ISNULL(Aktiviert, 1) = 1
+        IF ISNULL(@TagS, 0) > 0 SET @Tage = @Tage + 1
+        SET @Soll = @Soll + ISNULL(@TagS, 0)
+        SET @Tag = DATEADD(day, 1, @Tag)
+    END
+    IF @Tage > 0 SET @TagSoll = @Soll / @Tage
+    SELECT * INTO #ZFMonat FROM ZF_Personal_Zeiten WHERE AdrGruppe = 4 AND AdrNummer = @Nummer AND BuchungsDatum >= CONVERT(datetime, CONVERT(date, @Von)) AND BuchungsDatum < @Ende
+    DECLARE @Ist float, @Url float, @Krank float, @ZA float, @Bez float, @Ü1 float, @M1 float, @Ü2 float, @M2 float, @Ü3 float, @M3 float, @Ü4 float, @M4 float, @Ü5 float, @M5 float, @Ü6 float, @M6 float
+    SELECT @Ist = ISNULL(SUM(Menge), 0), @Url = ISNULL(SUM(CASE WHEN Urlaub = 1 THEN Menge ELSE 0 END), 0),
+        @Krank = ISNULL(SUM(CASE WHEN Krank = 1 THEN Menge ELSE 0 END), 0), @ZA = ISNULL(SUM(CASE WHEN ZA = 1 THEN Menge ELSE 0 END), 0),
+        @Bez = ISNULL(SUM(CASE WHEN ÜStdBezahlt = 1 THEN Menge ELSE 0 END), 0) FROM #ZFMonat
+    SELECT @Ü1 = ISNULL(SUM(Menge), 0), @M1 = ISNULL(AVG(Multi), 1) FROM #ZFMonat WHERE ÜKat = 1
+    SELECT @Ü2 = ISNULL(SUM(Menge), 0), @M2 = ISNULL(AVG(Multi), 1) FROM #ZFMonat WHERE ÜKat = 2
+    SELECT @Ü3 = ISNULL(SUM(Menge), 0), @M3 = ISNULL(AVG(Multi), 1) FROM #ZFMonat WHERE ÜKat = 3
+    SELECT @Ü4 = ISNULL(SUM(Menge), 0), @M4 = ISNULL(AVG(Multi), 1) FROM #ZFMonat WHERE ÜKat = 4
+    SELECT @Ü5 = ISNULL(SUM(Menge), 0), @M5 = ISNULL(AVG(Multi), 1) FROM #ZFMonat WHERE ÜKat = 5
+    SELECT @Ü6 = ISNULL(SUM(Menge), 0), @M6 = ISNULL(AVG(Multi), 1) FROM #ZFMonat WHERE ÜKat = 6
+    DECLARE @Vormonat varchar(7) = FORMAT(DATEADD(month, -1, @Von), 'MM') + '/' + CAST(YEAR(DATEADD(month, -1, @Von)) AS varchar(4))
+    DECLARE @UrlVM float = NULL, @KrankVM float = NULL, @ÜVM float = NULL, @UrlNeu float = 0
+    SELECT @UrlVM = UrlaubRest, @KrankVM = KrankBisher, @ÜVM = ÜStdRest FROM ZeitErf_Monatsabschluß WHERE AdrGrp = 4 AND AdrNr = @Nummer AND Monat = @Vormonat
+    IF MONTH(@Von) = 1 SET @KrankVM = 0
+    IF MONTH(@Von) = 1 SELECT @UrlNeu = ISNULL(SUM(UrlaubNeu), 0) FROM ZF_Personal_SollArbeitszeiten WHERE AdrGruppe = 4 AND AdrNummer = @Nummer AND Jahr = YEAR(@Von)
+    IF @UrlVM IS NULL SELECT @UrlVM = ISNULL(SUM(uebertrag), 0), @ÜVM = ISNULL(SUM(ÜStdÜbertrag), 0) FROM ZF_Personal_SollArbeitszeiten
+        WHERE AdrGruppe = 4 AND AdrNummer = @Nummer AND Jahr = YEAR(@Von)
+    SET @KrankVM = ISNULL(@KrankVM, 0)
+    DECLARE @Über float = @Ü1 * @M1 + @Ü2 * @M2 + @Ü3 * @M3 + @Ü4 * @M4 + @Ü5 * @M5 + @Ü6 * @M6, @Normal float = @Ist - (@Ü1 + @Ü2 + @Ü3 + @Ü4 + @Ü5 + @Ü6)
+    DECLARE @UrlRest float = ISNULL(@UrlVM, 0) + @UrlNeu - @Url, @ÜRest float = ISNULL(@ÜVM, 0) + (@Ist - @Soll) - @ZA - @Bez
+    SELECT @Nummer AS Nummer, (SELECT TOP 1 ISNULL(Name1, SuchName) FROM Adressen WHERE Gruppe = 4 AND Nummer = @Nummer) AS Name, @Monat AS Monat,
+        FORMAT(@Soll, 'N2', 'de-DE') + ' h' AS SollAZ, FORMAT(@Ist, 'N2', 'de-DE') + ' h' AS IstAZ, FORMAT(@Url, 'N2', 'de-DE') + ' h' AS Url, FORMAT(@Krank, 'N2', 'de-DE') + ' h' AS Krank, FORMAT(@Ist - @Url - @Krank, 'N2', 'de-DE') + ' h' AS ArbZeit,
+        FORMAT(@ZA, 'N2', 'de-DE') + ' h' AS ZA, FORMAT(@Bez, 'N2', 'de-DE') + ' h' AS BezÜStd, FORMAT(ISNULL(@UrlVM, 0), 'N2', 'de-DE') + ' h' AS Url_VM, FORMAT(@UrlNeu, 'N2', 'de-DE') + ' h' AS Url_Neu, FORMAT(-@Url, 'N2', 'de-DE') + ' h' AS Url_LM,
+        FORMAT(@UrlRest, 'N2', 'de-DE') + ' h' AS Url_Rest, FORMAT(@KrankVM, 'N2', 'de-DE') + ' h' AS Krank_VM, FORMAT(@Krank, 'N2', 'de-DE') + ' h' AS Krank_LM, FORMAT(@KrankVM + @Krank, 'N2', 'de-DE') + ' h' AS Krank_Bisher,
+        FORMAT(ISNULL(@ÜVM, 0), 'N2', 'de-DE') + ' h' AS ÜStd_VM, FORMAT(@Ist - @Soll, 'N2', 'de-DE') + ' h' AS ÜStd_LM, FORMAT(-@ZA, 'N2', 'de-DE') + ' h' AS ÜStd_ZA, FORMAT(-@Bez, 'N2', 'de-DE') + ' h' AS ÜStd_Bez, FORMAT(0, 'N2', 'de-DE') + ' h' AS ÜStd_Man,
+        FORMAT(@ÜRest, 'N2', 'de-DE') + ' h' AS ÜStd_Rest, 'h' AS Druckausgabe, FORMAT(@TagSoll, 'N2', 'de-DE') AS DsTagesSollAZ, FORMAT(@Normal, 'N2', 'de-DE') + ' h' AS Normalstunden,
+        FORMAT(@M1, 'N2', 'de-DE') AS Ü1Multi, FORMAT(@M2, 'N2', 'de-DE') AS Ü2Multi, FORMAT(@M3, 'N2', 'de-DE') AS Ü3Multi, FORMAT(@M4, 'N2', 'de-DE') AS Ü4Multi, FORMAT(@M5, 'N2', 'de-DE') AS Ü5Multi, FORMAT(@M6, 'N2', 'de-DE') AS Ü6Multi, FORMAT(@Ü1, 'N2', 'de-DE') + ' h' AS Ü1, FORMAT(@Ü2, 'N2', 'de-DE') + ' h' AS Ü2, FORMAT(@Ü3, 'N2', 'de-DE') + ' h' AS Ü3, FORMAT(@Ü4, 'N2', 'de-DE') + ' h' AS Ü4, FORMAT(@Ü5, 'N2', 'de-DE') + ' h' AS Ü5, FORMAT(@Ü6, 'N2', 'de-DE') + ' h' AS Ü6, FORMAT(@Über, 'N2', 'de-DE') + ' h' AS Überstunden, FORMAT(@Normal + @Über, 'N2', 'de-DE') + ' h' AS Leistungsstunden,
+        FORMAT(CASE WHEN @TagSoll > 0 THEN ISNULL(@UrlVM, 0) / @TagSoll ELSE 0 END, 'N2', 'de-DE') AS UVM_Tag, FORMAT(CASE WHEN @TagSoll > 0 THEN @Url / @TagSoll ELSE 0 END, 'N2', 'de-DE') AS ULM_Tag, FORMAT(CASE WHEN @TagSoll > 0 THEN @UrlRest / @TagSoll ELSE 0 END, 'N2', 'de-DE') AS URest_Tag, FORMAT(CASE WHEN @TagSoll > 0 THEN @KrankVM / @TagSoll ELSE 0 END, 'N2', 'de-DE') AS KVM_Tag,
+        FORMAT(CASE WHEN @TagSoll > 0 THEN @Krank / @TagSoll ELSE 0 END, 'N2', 'de-DE') AS KAM_Tag, FORMAT(CASE WHEN @TagSoll > 0 THEN @KrankVM + @Krank / @TagSoll ELSE 0 END, 'N2', 'de-DE') AS KBisher_Tag, CAST(CASE WHEN @ZA > 0 THEN 1 ELSE 0 END AS bit) AS ZaVisible,
+        FORMAT(0, 'N2', 'de-DE') AS ÜStd_Man_Tag, FORMAT(0, 'N2', 'de-DE') + ' h' AS Url_Man, FORMAT(0, 'N2', 'de-DE') AS Url_Man_Tag,
+        FORMAT(ISNULL((SELECT SUM(Ausloese) FROM ZF_Personal_Ausloese WHERE AdrGruppe = 4 AND AdrNummer = @Nummer
+            AND BuchungsDatum >= CONVERT(datetime, CONVERT(date, @Von)) AND BuchungsDatum < @Ende), 0), 'N2', 'de-DE') AS Ausloese,
+        CAST(CASE WHEN ISNULL((SELECT CAST(Wert AS nvarchar(10)) FROM Vorgaben WHERE Feldname = 'chkUrlaubTageweise'), '0') <> '0' THEN 1 ELSE 0 END AS bit) AS UrlaubTageweise,
+        CAST(CASE WHEN ISNULL((SELECT CAST(Wert AS nvarchar(10)) FROM Vorgaben WHERE Feldname = 'chkKrankTageweise'), '0') <> '0' THEN 1 ELSE 0 END AS bit) AS KrankTageweise
+    DROP TABLE #ZFMonat
+    DROP TABLE #ZFFeiertage
+END
+GO
+
+-- AdrGetKontaktTypBezeichnung (071 AdrDrucken, 103 AdrDSGVO and DsgvoExportProvider): the name of a
+-- contact line's type (AdrKontaktTyp, 033), as 071's Outlook export names them.
+CREATE FUNCTION dbo.AdrGetKontaktTypBezeichnung (@Typ int) RETURNS nvarchar(20) AS
+BEGIN
+    RETURN CASE @Typ WHEN 1 THEN N'Telefon' WHEN 2 THEN N'Handy' WHEN 3 THEN N'Fax' WHEN 4 THEN N'eMail' WHEN 5 THEN N'Hyperlink'
+        WHEN 6 THEN N'News' ELSE N'' END
+END
+GO
+
+-- Bestellwesen_OÜ_Link (typed DataSet Bestellwesen_OÜ_Link in 102): which order line books on which
+-- cost-control line of a project or small order (KÜ_AddBuchungAusBestellwesen writes it, 103 reads it).
+IF OBJECT_ID(N'dbo.Bestellwesen_OÜ_Link') IS NULL
+CREATE TABLE [dbo].[Bestellwesen_OÜ_Link] ([SatzID] BIGINT IDENTITY(1,1) NOT NULL PRIMARY KEY, [KopfNummer] NVARCHAR(255) NULL,
+    [LaufendeNummer] INT NULL, [Art] NVARCHAR(1) NULL, [ProjektNr] NVARCHAR(10) NULL, [LfdNr] INT NULL)
+GO
+-- 055 stack print of project documents (frmProjektauftragStapelDruck): the documents put on the
+-- stack of a program instance, with their print options.
+IF OBJECT_ID(N'dbo.TMPAuftrag_DruckStapel') IS NULL CREATE TABLE [dbo].[TMPAuftrag_DruckStapel] (
+    [ProgID] VARCHAR(20) NOT NULL, [AuftragNr] VARCHAR(10) NOT NULL, [AuftragStatus] INT NOT NULL, [SonstKey] VARCHAR(20) NOT NULL,
+    [DruckDatum] DATETIME NULL, [VonLfdNr] INT NULL, [BisLfdNr] INT NULL, [VonNACHTRKZ] VARCHAR(3) NULL, [BisNACHTRKZ] VARCHAR(3) NULL,
+    [MengeLautAufmass] BIT NULL, [AuchOhneAufmassblatt] BIT NULL, [VonAufmassBlatt] VARCHAR(10) NULL, [BisAufmassBlatt] VARCHAR(10) NULL,
+    [MengeLautLieferschein] BIT NULL, [VonLieferschein] VARCHAR(20) NULL, [BisLieferschein] VARCHAR(20) NULL, [MatBedarfPaketeAuflösen] BIT NULL,
+    [PosBemerkungAusgeben] BIT NULL, [AnzahlKopien] SMALLINT NULL, [Vorlage] INT NULL, [EinfuegeDatum] DATETIME NULL, [Drucken] BIT NULL,
+    [Gedruckt] BIT NULL, [MitUeberweisungstraeger] BIT NULL,
+    PRIMARY KEY ([ProgID], [AuftragNr], [AuftragStatus], [SonstKey]))
+GO
+-- Fills the stack: the orders that the form's condition @SQLWHERE (on the columns of Auftrag)
+-- selects, each with the document of its current status (number and print date from
+-- Auftrag_Druckdatum); a document printed already only if the bit of its status (status / 10 - 1)
+-- is set in @AuchGedruckteBitMaske. Documents on the stack already stay once.
+CREATE PROCEDURE [dbo].[NETAuftrag_DruckstapelFuellen] @ProgID varchar(20), @SQLWHERE varchar(4000), @AuchGedruckteBitMaske int
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @sql nvarchar(max) = N'INSERT INTO TMPAuftrag_DruckStapel (ProgID, AuftragNr, AuftragStatus, SonstKey, DruckDatum, AnzahlKopien, Vorlage, EinfuegeDatum, Drucken, Gedruckt)
+        SELECT @P, x.AuftragNr, x.Status, x.SonstKey, x.DruckDatum, x.AnzahlKopien, x.Vorlage, GETDATE(), 1, 0 FROM (
+            SELECT Auftrag.AuftragNr, ISNULL(Auftrag.Status, 0) AS Status,
+                ISNULL((SELECT MAX(d.Nummer) FROM Auftrag_Druckdatum d WHERE d.AuftragNr = Auftrag.AuftragNr AND d.Status = Auftrag.Status), '''') AS SonstKey,
+                (SELECT MAX(d.DruckDatum) FROM Auftrag_Druckdatum d WHERE d.AuftragNr = Auftrag.AuftragNr AND d.Status = Auftrag.Status) AS DruckDatum,
+                ISNULL(Auftrag.AnzahlKopien, 1) AS AnzahlKopien, Auftrag.DruckFormVorlage AS Vorlage
+            FROM Auftrag WHERE ' + CASE WHEN LTRIM(ISNULL(@SQLWHERE, '')) = '' THEN N'1=1' ELSE CAST(@SQLWHERE AS nvarchar(4000)) END + N') x
+        WHERE (x.DruckDatum IS NULL OR x.Status >= 10 AND (@M & POWER(2, x.Status / 10 - 1)) <> 0)
+            AND NOT EXISTS (SELECT 1 FROM TMPAuftrag_DruckStapel s WHERE s.ProgID = @P AND s.AuftragNr = x.AuftragNr AND s.AuftragStatus = x.Status AND s.SonstKey = x.SonstKey)'
+    EXEC sp_executesql @sql, N'@P varchar(20), @M int', @P = @ProgID, @M = @AuchGedruckteBitMaske
+END
+GO
+
+-- 071 AdrStapelDSGVOPruefenDetail, now with the till's receipts (KassenBelege): per customer from @KdNrVon to @KdNrBis, the records inside (In)
+-- and outside (Out: older or undated) the ten-year period: small orders (Regie), orders of goods,
+-- projects (customer role 21), invoices (Deb), incoming invoices (Kred), parked orders (Aa) and
+-- appointments; whether an installation hangs below it (vorhKd). Löschen and Bereinigen are the
+-- window's ticks. Cost control and price comparisons have no tables in this schema: 0.
+ALTER PROCEDURE [dbo].[DSGVO_Adressen_Uebersicht] @KdNrVon int, @KdNrBis int
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Frist datetime = DATEADD(year, -10, GETDATE())
+    CREATE TABLE #DSGVO (Löschen bit NOT NULL, Bereinigen bit NOT NULL, Nummer int, Gruppe int, Name1 nvarchar(255), Name2 nvarchar(255),
+        Strasse nvarchar(255), Ort nvarchar(255), vorhKd bit NOT NULL)
+    INSERT INTO #DSGVO (Löschen, Bereinigen, Nummer, Gruppe, Name1, Name2, Strasse, Ort, vorhKd)
+    SELECT 0, 0, a.Nummer, a.Gruppe, a.Name1, a.Name2, a.[Straße], a.Ort,
+        CASE WHEN EXISTS (SELECT 1 FROM KD_Baum ab INNER JOIN KD_Baum an ON an.ParentID = ab.BaumID AND an.Typ = 2 WHERE ab.Typ = 1 AND ab.ObjektID = a.Nummer) THEN 1 ELSE 0 END
+    FROM Adressen a WHERE a.Gruppe = 1 AND a.Nummer BETWEEN @KdNrVon AND @KdNrBis
+    SELECT d.Löschen, d.Bereinigen, d.Nummer, d.Gruppe, d.Name1, d.Name2, d.Strasse, d.Ort,
+        (SELECT COUNT(*) FROM KleinteilKopf k WHERE k.KundenNummer = d.Nummer AND k.ErfassungsDatum >= @Frist) AS anzRegieIn,
+        (SELECT COUNT(*) FROM KleinteilKopf k WHERE k.KundenNummer = d.Nummer AND ISNULL(k.ErfassungsDatum, '19000101') < @Frist) AS anzRegieOut,
+        (SELECT COUNT(*) FROM KassenBelege k WHERE k.AdrGruppe = d.Gruppe AND k.AdrNummer = d.Nummer AND k.Datum >= @Frist) AS anzKasseIn,
+        (SELECT COUNT(*) FROM KassenBelege k WHERE k.AdrGruppe = d.Gruppe AND k.AdrNummer = d.Nummer AND ISNULL(k.Datum, '19000101') < @Frist) AS anzKasseOut,
+        (SELECT COUNT(*) FROM BestellKopf b WHERE b.KundenNummer = d.Nummer AND b.ErfassungsDatum >= @Frist) AS anzBestellungenIn,
+        (SELECT COUNT(*) FROM BestellKopf b WHERE b.KundenNummer = d.Nummer AND ISNULL(b.ErfassungsDatum, '19000101') < @Frist) AS anzBestellungenOut,
+        (SELECT COUNT(*) FROM Auftrag p INNER JOIN Auftrag_Adr pa ON pa.AuftragNr = p.AuftragNr AND pa.Gruppe = 21 WHERE pa.AdrNummer = d.Nummer AND p.Datum >= @Frist) AS anzProjektIn,
+        (SELECT COUNT(*) FROM Auftrag p INNER JOIN Auftrag_Adr pa ON pa.AuftragNr = p.AuftragNr AND pa.Gruppe = 21 WHERE pa.AdrNummer = d.Nummer AND ISNULL(p.Datum, '19000101') < @Frist) AS anzProjektOut,
+        (SELECT COUNT(*) FROM DebiVerw_Rechnungen r WHERE r.KdNr = d.Nummer AND r.RechDatum >= @Frist) AS anzDebIn,
+        (SELECT COUNT(*) FROM DebiVerw_Rechnungen r WHERE r.KdNr = d.Nummer AND ISNULL(r.RechDatum, '19000101') < @Frist) AS anzDebOut,
+        (SELECT COUNT(*) FROM KrediVerw_Rechnungen r WHERE r.LiefNr = d.Nummer AND r.RechDatum >= @Frist) AS anzKredIn,
+        (SELECT COUNT(*) FROM KrediVerw_Rechnungen r WHERE r.LiefNr = d.Nummer AND r.RechDatum < @Frist) AS anzKredOut,
+        0 AS anzKost,
+        (SELECT COUNT(*) FROM KT_AuftragsAnnahme_Park p WHERE p.KundenNummer = d.Nummer AND p.Anlage >= @Frist) AS anzAaIn,
+        (SELECT COUNT(*) FROM KT_AuftragsAnnahme_Park p WHERE p.KundenNummer = d.Nummer AND ISNULL(p.Anlage, '19000101') < @Frist) AS anzAaOut,
+        (SELECT COUNT(*) FROM pm_TeilaufgabenKundenVerknüpfung v INNER JOIN pm_ProjektTeilaufgaben t ON t.ProjektID = v.VorgangNr AND t.LfdNr = v.ProjektLfdNr
+            WHERE v.KundenNr = d.Nummer AND t.Anfang >= @Frist) AS anzTermIn,
+        (SELECT COUNT(*) FROM pm_TeilaufgabenKundenVerknüpfung v INNER JOIN pm_ProjektTeilaufgaben t ON t.ProjektID = v.VorgangNr AND t.LfdNr = v.ProjektLfdNr
+            WHERE v.KundenNr = d.Nummer AND ISNULL(t.Anfang, '19000101') < @Frist) AS anzTermOut,
+        0 AS anzPreis, d.vorhKd
+    FROM #DSGVO d ORDER BY d.Nummer
+    DROP TABLE #DSGVO
+END
+GO

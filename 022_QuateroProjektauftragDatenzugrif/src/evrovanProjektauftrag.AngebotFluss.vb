@@ -328,6 +328,7 @@ Partial Public Class evrovanProjektauftrag
             blnGeändert = rdrV("Geändert")
             blnPosVorhanden = rdrV("PosVorhanden")
         End If
+        rdrV.Close()
         rdrV = Nothing
         cmdV = Nothing
 L0:

@@ -135,7 +135,7 @@ Public Class Engine
                                  For i = 0 To proc.Parameters.Count - 1
                                      Dim p = proc.Parameters(i), pn = p.VariableName.Value.ToLowerInvariant()
                                      Dim a = args.FirstOrDefault(Function(x) x.Name.ToLowerInvariant() = pn)
-                                     If a Is Nothing AndAlso i < args.Count AndAlso args(i).Name = "" Then a = args(i)
+                                     If a Is Nothing AndAlso i < args.Count AndAlso args(i).Name = "" Then a = args(i) : a.Name = p.VariableName.Value ' names a positional OUTPUT argument for the copy back below
                                      Dim v As New Var With {.Decl = TypeText(p.DataType)}
                                      If a IsNot Nothing Then
                                          v.Value = Functions.Cast(v.Decl, ToSqlite(a.Value), Nothing)
@@ -618,7 +618,8 @@ Public Class Engine
         Select Case True
             Case TypeOf f Is SchemaObjectName, TypeOf f Is FunctionCall, TypeOf f Is LeftFunctionCall, TypeOf f Is RightFunctionCall,
                  TypeOf f Is CastCall, TypeOf f Is ConvertCall, TypeOf f Is TryCastCall, TypeOf f Is TryConvertCall,
-                 TypeOf f Is ParameterlessCall, TypeOf f Is IIfCall, TypeOf f Is SelectSetVariable, TypeOf f Is GlobalVariableExpression
+                 TypeOf f Is ParameterlessCall, TypeOf f Is IIfCall, TypeOf f Is SelectSetVariable, TypeOf f Is GlobalVariableExpression,
+                 TypeOf f Is OdbcLiteral
                 Return True
             Case TypeOf f Is QuerySpecification : Return DirectCast(f, QuerySpecification).TopRowFilter IsNot Nothing
             Case TypeOf f Is BinaryExpression : Return DirectCast(f, BinaryExpression).BinaryExpressionType = BinaryExpressionType.Add
@@ -715,6 +716,9 @@ Public Class Engine
                 Dim f = DirectCast(g, IIfCall)
                 Return "CASE WHEN " & R(f.Predicate) & " THEN " & R(f.ThenExpression) & " ELSE " & R(f.ElseExpression) & " END"
             Case TypeOf g Is SelectSetVariable : Return R(DirectCast(g, SelectSetVariable).Expression)
+            Case TypeOf g Is OdbcLiteral ' {d '2024-01-31'}, {ts '...'}: the text as this stand-in stores dates
+                Dim o = DirectCast(g, OdbcLiteral)
+                Return "'" & o.Value.Replace("'", "''") & If(o.OdbcLiteralType = OdbcLiteralType.Date, " 00:00:00.000", "") & "'"
             Case TypeOf g Is GlobalVariableExpression
                 Select Case DirectCast(g, GlobalVariableExpression).Name.ToUpperInvariant()
                     Case "@@IDENTITY" : Return "last_insert_rowid()"

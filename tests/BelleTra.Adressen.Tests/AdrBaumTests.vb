@@ -133,4 +133,50 @@ Public Class AdrBaumTests
         Assert.Equal("0228 9|angerufen", SqlConnect.GetOneValue("SELECT Telefon FROM Telefon WHERE AdrGruppe=1 AND AdrNummer=" & kopie.Nummer) & "|" &
                      SqlConnect.GetOneValue("SELECT Bemerkung FROM AdressenLogbuch WHERE AdrGruppe=1 AND AdrNummer=" & kopie.Nummer))
     End Sub
+
+    ''' <summary>
+    ''' The GDPR window on one customer, the deletion confirmed three times: an address made twelve
+    ''' years ago with no document is deleted with its phone numbers; one with only an old till receipt,
+    ''' which must be kept, is set inactive instead.
+    ''' </summary>
+    <Fact>
+    Public Sub DSGVO_AlteAdresseOhneVorgang_Geloescht_MitAltemBeleg_Inaktiv()
+        Quatero.Basis.App.IsTest = True ' the user of the log entries comes from the program, not the Access host
+        Dim ohne = NeueAdresse("Alt")
+        Dim mitBeleg = NeueAdresse("Kunde")
+        SqlConnect.RunSql("UPDATE Adressen SET Anlagedatum = DATEADD(year, -12, GETDATE()) WHERE Gruppe = 1 AND Nummer IN (" & ohne.Nummer & ", " & mitBeleg.Nummer & ")")
+        SqlConnect.RunSql("INSERT INTO Telefon (AdrGruppe, AdrNummer, ZeilenNr, Telefon) VALUES (1, " & ohne.Nummer & ", 1, '0228 1')")
+        SqlConnect.RunSql("INSERT INTO KassenBelege (KassenNr, BelegNr, Datum, AdrGruppe, AdrNummer) VALUES (9, 1, DATEADD(year, -12, GETDATE()), 1, " & mitBeleg.Nummer & ")")
+
+        Assert.StartsWith("Gelöschte Adressen: 1", DsgvoLoeschen(ohne.Nummer))
+        Assert.Contains("Inaktiv gesetzte Adressen: 1", DsgvoLoeschen(mitBeleg.Nummer))
+        Assert.Equal(0, CInt(SqlConnect.GetOneValue("SELECT COUNT(*) FROM Adressen WHERE Gruppe = 1 AND Nummer = " & ohne.Nummer)))
+        Assert.Equal(0, CInt(SqlConnect.GetOneValue("SELECT COUNT(*) FROM Telefon WHERE AdrGruppe = 1 AND AdrNummer = " & ohne.Nummer)))
+        Assert.Equal(1, CInt(SqlConnect.GetOneValue("SELECT COUNT(*) FROM Adressen WHERE Gruppe = 1 AND Kunde_deaktiv = 1 AND Nummer = " & mitBeleg.Nummer)))
+    End Sub
+
+    ''' <summary>Opens the GDPR window on the customer and deletes, answering Yes to each question; other messages are closed.</summary>
+    Private Shared Function DsgvoLoeschen(nummer As Integer) As String
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each dlg In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso f.Modal).ToList()
+                                       If TypeOf dlg Is Quatero.Basis.Forms.EvrovanMsgBox Then
+                                           CType(dlg.Controls.Find("btnJa", True)(0), Button).PerformClick()
+                                       Else
+                                           dlg.Close()
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        Dim frm As AdrDSGVO = Nothing
+        Try
+            frm = New AdrDSGVO(nummer, 1)
+            frm.Show()
+            CType(frm.Controls.Find("btnLoeschen", True)(0), Button).PerformClick()
+            Return frm.Controls.Find("tbxDatenInfo_Loeschen", True)(0).Text
+        Finally
+            timer.Dispose()
+            If frm IsNot Nothing Then frm.Close()
+        End Try
+    End Function
 End Class

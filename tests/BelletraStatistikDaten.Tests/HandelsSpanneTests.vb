@@ -5,8 +5,8 @@ Imports Xunit
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>The trade margin of an article bought and sold this month, through clsDaten_HandelsSpanne as window 034 reads it.</summary>
+<Collection("LiBraS")>
 Public Class HandelsSpanneTests
-    Implements IClassFixture(Of LibrasFixture)
 
     Public Sub New(db As LibrasFixture)
     End Sub

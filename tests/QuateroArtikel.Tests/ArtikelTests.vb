@@ -102,4 +102,22 @@ Public Class ArtikelTests
         End Using
     End Sub
 
+    Private Shared Function Nummern(Where As String) As String
+        Return String.Join(",", SqlConnect.GetData("SELECT BestellNr FROM Artikel WHERE HKZ='0003' AND " & Where & " ORDER BY BestellNr").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
+    End Function
+
+    <Fact>
+    Public Sub ADeletedArticleGoesToTheBinAndThenAwayButOneInStockStays()
+        ArtikelAnlegen("0003", "D-100", "Nippel")
+        Dim IDLager = ArtikelAnlegen("0003", "D-101", "Nippel lang")
+        SqlConnect.RunSql("INSERT INTO LagerKopf (LagerArtikelIdent, Lagernummer, ArtikelIdent, BestellNr, HKZ, Lagerbestand) VALUES (9300, 1, " & IDLager & ", 'D-101', '0003', 3)")
+        Dim Löschen As New Artikel_DatenHandling("0003") With {.VonBestellNummer = "D-100", .BisBestellNummer = "D-101", .MitLagerLöschen = False, .PhysikalischLöschen = False}
+        Assert.True(Löschen.ArtikelLöschen(True))
+        Assert.Equal("D-100", Nummern("Gelöscht = 1"))
+
+        Löschen.PhysikalischLöschen = True
+        Assert.True(Löschen.ArtikelLöschen(True))
+        Assert.Equal("D-101", Nummern("1=1"))
+    End Sub
+
 End Class

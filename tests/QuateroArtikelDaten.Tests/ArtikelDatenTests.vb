@@ -87,4 +87,26 @@ Public Class ArtikelDatenTests
         Assert.Equal({"A-17", "Hauptstr. 5", "Musterstadt"}, {Kopf!Auftragsnummer, Kopf!Adresse_Strasse, Kopf!Adresse_Ort})
     End Sub
 
+    <Fact>
+    Public Sub TheSearchResultHoldsTheHitsAndNamesTheirDealers()
+        Artikel("0004", "M-1", "Muffe 15", 1, "")
+        Artikel("0005", "M-2", "Muffe 22", 2, "")
+        Artikel("0005", "M-3", "Nippel 22", 2, "")
+        Dim S As New ArtikelSuche With {.SuchBegriff = "Muffe", .HKZ = "", .SuchIndex = ArtikelSuche.SuchIndexe.cnstText1Suche}
+        Assert.Equal("M-1,M-2", String.Join(",", S.GetArtikel_SuchenRs().Rows.Cast(Of DataRow).Select(Function(r) r("BestellNr")).OrderBy(Function(b) b)))
+
+        S.Artikel_UGSTabelleFüllen(False)
+        Dim Händler = New Storeds().GetHändlerSourceAusSuche(Storeds.EvrovanHändlerGridView_SourceFestlegen.ArtikelUGS)
+        Assert.Equal("0004:1,0005:1", String.Join(",", Händler.Rows.Cast(Of DataRow).Select(Function(r) r("Nummer") & ":" & r("Anzahl"))))
+    End Sub
+
+    <Fact>
+    Public Sub APriceGroupPricesTheDealersArticlesFromItsBase()
+        Artikel("0006", "P-1", "Schelle", 20, "")
+        SqlConnect.RunSql("INSERT INTO PreisGruppen (Nummer, KalkulationsSpanne, Rundung, Tolleranz, AufVK, KalkulationsArt) VALUES ('G1', 0.25, 0, 0, 0, 2)")
+        Dim P As New Preise With {.Hkz = "0006", .PreisGruppe = "G1"}
+        P.ArtikelPreisGruppenBerechnen()
+        Assert.Equal(25.0, CDbl(SqlConnect.DLookUp("Preis", "ArtikelPreise", "PreisGruppe='G1'")))
+    End Sub
+
 End Class

@@ -127,4 +127,46 @@ Public Class BestellungTests
         Assert.Equal("P900000001 LS-1", liste.Rows.Single().Nummer & " " & liste.Rows.Single().LieferscheinNummer)
     End Sub
 
+    <Fact>
+    Public Sub DieLagerbestellungFuelltArtikelUnterDemMindestbestandAufDenOptimalbestandAuf()
+        Quatero.Basis.Datenbank.SqlConnect.RunSql("INSERT INTO Artikel (HKZ, BestellNr, ArtikelNummer, Text1, HauptWarenGruppe) VALUES " &
+                                                  "('GL1', 'L-1', 'N-1', 'Rohr', 'WL'), ('GL1', 'L-2', 'N-2', 'Muffe', 'WL'), ('GL1', 'L-3', 'N-3', 'Bogen', 'WX')")
+        Quatero.Basis.Datenbank.SqlConnect.RunSql("INSERT INTO LagerKopf (LagerArtikelIdent, Lagernummer, HKZ, BestellNr, [Min Bestand], [Max Bestand], [Opt Bestand], Lagerbestand) VALUES " &
+                                                  "(9001, 1, 'GL1', 'L-1', 10, 50, 30, 4), (9002, 1, 'GL1', 'L-2', 10, 50, 30, 12), (9003, 1, 'GL1', 'L-3', 10, 50, 30, 0)")
+        ' Two pieces of L-1 are on order already and count as stock.
+        NeuerKopf("Frei_0901", "GL1", "FREI")
+        Dim elemente As New clsDaten_BestellElemente With {.KopfNummer = "Frei_0901"}
+        elemente.Neu()
+        With elemente.Rows(0)
+            .HKZ = "GL1"
+            .BestellNummer = "L-1"
+            .Stueck = 2
+            .Speichern()
+        End With
+
+        Dim bestellung As New BestellungAnlegen With {.VonLager = 1, .AuffuellArt = 1, .VonWarenGruppe = "WL", .BisWarenGruppe = "WL",
+                                                      .DatenQuelle = Vorgabewerte.eDatenQuelle.Lager}
+        ' Closes the message a price lookup may show (its procedure ArtikelPreis belongs to the article part).
+        Dim Schliessen As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler Schliessen.Tick, Sub()
+                                        For Each f In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).Where(Function(x) x.Modal).ToList()
+                                            f.Close()
+                                        Next
+                                    End Sub
+        Schliessen.Start()
+        ' The part's settings start the program (ProgInit) under the company Evrovan; the test's database is set again after.
+        Dim Verbindung = Quatero.Basis.Datenbank.SqlConnect.ConnectionString
+        VorgabenVerwalten.globalVorgaben()
+        Quatero.Basis.Registry.RegistryStr.RegistryFirma = "SqlServerTest"
+        Quatero.Basis.Datenbank.SqlConnect.ConnectionString = Verbindung
+        Quatero.Basis.DataSets.clsDBConnect.SetDBConnectString(Verbindung)
+        Assert.True(bestellung.LagerBestellung())
+        Schliessen.Dispose()
+        Dim auswahl As New clsDaten_BestellElementeAuswahl
+        auswahl.Lesen(clsDaten_BestellElementeAuswahl.eLeseArt.Alle)
+        Dim zeile = auswahl.Rows.Single()
+        Assert.Equal({"L-1", "N-1", "Rohr"}, {zeile.BestellNummer, zeile.ArtikelNummer, zeile.Text1})
+        Assert.Equal(24.0, zeile.Stueck)
+    End Sub
+
 End Class

@@ -141,10 +141,37 @@ Public Class DebitorenTests
         Assert.Equal({1190D, 1190D}, {CDec(zeile("RechBetrag")), CDec(zeile("OPBetrag"))})
     End Sub
 
+    <Fact>
+    Public Sub DiePruefungFindetDieFehlendenRechnungsnummernOhneDieGutschriften()
+        Rechnung("R9700001", 10701, 100)
+        Rechnung("R9700005", 10705, 100)
+        ' R9700002 is a credit note, so among the invoices its number counts as missing.
+        Dim gs = Rechnung("R9700002", 10702, 0)
+        gs.BuchungEintragen(DebitorEvrovanKonto.Gutschrift, 50, "8400", #1/6/2026#, "")
+        Using Fenster As New DebiVerwCheckRechnummern
+            Fenster.Show()
+            Dim Feld = Function(Name As String) Fenster.Controls.Find(Name, True)(0)
+            Feld("txtMuster").Text = "R97%"
+            Feld("upDownZeichenanzahl").Text = "8"
+            CType(Feld("cmbArtRechGutschrift"), ComboBox).SelectedValue = 0
+            Feld("upDownAnzahlWeitersuchen").Text = "10"
+            CType(Feld("chkNurFehlende"), CheckBox).Checked = True
+            CType(Feld("btnAuswahlAnzeigen"), Button).PerformClick()
+            CType(Feld("btnFehlendeNummernAnzeigen"), Button).PerformClick()
+            Dim Ergebnis = CType(Feld("grdErgebnisseFehlendeNummern"), DataGridView)
+            Dim Bis = Date.Now.AddSeconds(20)
+            While Ergebnis.Rows.Cast(Of DataGridViewRow).All(Function(r) r.IsNewRow) AndAlso Date.Now < Bis
+                Application.DoEvents()
+            End While
+            Assert.Equal({"R9700002", "R9700003", "R9700004"}, Ergebnis.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("RechNr").Value)))
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>One SQL Server stand-in for all test classes.</summary>
 <CollectionDefinition("Datenbank")>
 Public Class DatenbankCollection
     Implements ICollectionFixture(Of ServerFixture)
+
 End Class

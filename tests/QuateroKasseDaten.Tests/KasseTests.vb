@@ -60,4 +60,28 @@ Public Class KasseTests
     Public Sub BelegOhnePositionen_WirdNichtGebucht()
         Assert.False(Verkauf(3, 0, 0, "1"))
     End Sub
+
+    ''' <summary>
+    ''' A sale broken off after its line was put on is found by the check at the till's start; once
+    ''' cancelled the check passes, and the closing's second page lists it as a special receipt.
+    ''' </summary>
+    <Fact>
+    Public Sub AbgebrochenerVerkauf_BeimStartGefunden_StornoAufZweiterSeite()
+        Assert.True(Verkauf(1, 2, 10, "2"))
+        Dim start As New AbschlussDaten With {.KassenNr = 1}
+        Dim bericht As String = Nothing, nr As Integer
+        Assert.True(start.BelegOhneAbschlussAufPlausiChecken(bericht, nr, True))
+
+        Sql("INSERT INTO KassenBelege (KassenNr, BelegNr, Datum, ZahlungsZeit, KassiererNummer, Geparkt, Storno, Beleg_VorgangsArt, BelegArt) VALUES (1, 2, @Jetzt, @Jetzt, 3, 0, 0, 1, 1)")
+        Call New clsDaten_Vorgänge(1, 2).NeuerVorgang(New ArtikelSatz_Evrovan With {.Text1 = "Buch", .Menge = 1, .ListenVk = 7, .MwstKz = "2"}, True)
+        Assert.False(start.BelegOhneAbschlussAufPlausiChecken(bericht, nr, True))
+        Assert.Equal(2, nr)
+        Assert.Contains("Beleg 2", bericht)
+
+        Sql("UPDATE KassenBelege SET Storno = 1 WHERE KassenNr = 1 AND BelegNr = 2")
+        Assert.True(start.BelegOhneAbschlussAufPlausiChecken(bericht, nr, True))
+        Call New AbschlussDatenAufbereiten(1, -1, Date.Today, Date.Today.AddDays(1)).KassenAbschlussDatenFuellenZweiteSeite()
+        Assert.Equal("2:7", CStr(Wert("SELECT CAST(BelegNr AS NVARCHAR(10)) + ':' + CAST(Betrag AS NVARCHAR(10)) FROM KassenAbschlussDaten WHERE KassenNr = 1 AND Storniert = 1")))
+        Assert.Equal(1, CInt(Wert("SELECT COUNT(*) FROM KassenAbschlussDaten WHERE KassenNr = 1")))
+    End Sub
 End Class

@@ -83,4 +83,20 @@ Public Class KISDebitorTests
         Assert.Equal({595D, 95D}, {CDec(summen("RechBetrag_SR")), CDec(summen("Zahlung"))})
         Assert.Equal({"595 S", "95 H"}, debitor.GetBuchungen().Rows.Cast(Of DataRow).Select(Function(r) CDec(r("Betrag")).ToString("0") & " " & CStr(r("S/H"))))
     End Sub
+
+    <Fact>
+    Public Sub TheCashNodeShowsTheCustomersCashSalesOfTheYear()
+        Dim cmd = KISConnect.SqlConnector.CreateSqlCommand()
+        cmd.CommandText = "INSERT INTO KassenBelege (KassenNr, BelegNr, Datum, AdrGruppe, AdrNummer, Geparkt, Storno) VALUES (1, 1, @Heute, 1, 506, 0, 0), (1, 2, @VorJahr, 1, 506, 0, 0), (1, 3, @Heute, 1, 506, 1, 0);" &
+                          "INSERT INTO KassenVorgänge (KassenNr, BelegNr, LfdNummer, Menge, VK) VALUES (1, 1, 1, 2, 10), (1, 2, 1, 1, 5), (1, 3, 1, 1, 100)"
+        cmd.Parameters.AddWithValue("@Heute", Date.Today)
+        cmd.Parameters.AddWithValue("@VorJahr", Date.Today.AddYears(-1))
+        cmd.ExecuteNonQuery()
+        Dim kunde As New Adresse(506, AdrGruppe.Kunde)
+        Dim jahr As New Quatero.Basis.Datentypen.DateRange(New Date(Date.Today.Year, 1, 1), New Date(Date.Today.Year, 12, 31, 23, 59, 59))
+
+        Assert.Equal(20.0, KISConnect.GetGesamtUmsatzKunde(kunde, jahr, False, True))
+        Assert.Equal(25.0, KISConnect.GetGesamtUmsatzKunde(kunde, Nothing, False, True))
+    End Sub
+
 End Class

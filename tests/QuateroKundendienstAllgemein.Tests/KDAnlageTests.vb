@@ -47,4 +47,22 @@ Public Class KDAnlageTests
         Assert.Equal({"Solaranlage Dach", "4", "True"}, {gelesen.Bezeichnung, CStr(gelesen.MakroID), CStr(gelesen.Gesperrt)})
     End Sub
 
+    ''' <summary>
+    ''' The totals a service order shows (KDDetailVorgang): lines at the calculation kind's price
+    ''' less their discount, the surcharge line shared out on material and labour of its range, and
+    ''' the gross profit over purchase prices, per labour hour.
+    ''' </summary>
+    <Fact>
+    Public Sub TheTotalsOfAServiceOrderGiveItsGrossProfit()
+        Quatero.Basis.Datenbank.SqlConnect.RunSql("INSERT INTO KleinteilKopf (Nummer, KalkulationsArt, MWST) VALUES ('R-14', 'L', 0.19);" &
+            "INSERT INTO KleinteilElemente (KopfNummer, LaufendeNummer, Kennziffer, Stueck, Vk1, Vk2, Ek, Rabatt, [Zähler]) VALUES ('R-14', 1, 'AP', 2, 50, 60, 30, -10, 1);" &
+            "INSERT INTO KleinteilElemente (KopfNummer, LaufendeNummer, Kennziffer, Stueck, Vk1, Vk2, Ek, [Zähler]) VALUES ('R-14', 2, 'LP', 2, 40, 45, 25, 2);" &
+            "INSERT INTO KleinteilElemente (KopfNummer, LaufendeNummer, Kennziffer, Stueck, Vk1, Vk2, VonPos, BisPos, [Zähler]) VALUES ('R-14', 3, 'ZU', 10, 1.7, 1.7, 1, 2, 3)")
+        Dim s = KDRegieProviderBasis.GetVorgangGesamt("R-14")
+        Assert.Equal({187.0, 222.53}, {s.GesamtNetto, s.GesamtBrutto})
+        Assert.Equal({90.0, 60.0, 80.0, 50.0}, {s.Material_Verkauf, s.Material_Einkauf, s.Lohn_Verkauf, s.Lohn_Einkauf})
+        Assert.Equal({17.0, 9.0, 8.0}, {s.Zuschlag_Verkauf, s.Material_Zuschlag, s.Lohn_Zuschlag}.Select(Function(x) Math.Round(x, 6)))
+        Assert.Equal({77.0, 38.5}, {s.Rohertrag, s.Rohertrag_Stunde})
+    End Sub
+
 End Class

@@ -88,4 +88,43 @@ Public Class LagerTests
         Assert.Equal(0, SqlConnect.GetData("SELECT * FROM LagerKopf WHERE ArtikelIdent=" & ID).Rows.Count)
     End Sub
 
+    <Fact>
+    Public Sub TheStockValueFollowsTheBookingsAtArticleAndAveragePrice()
+        Dim Lf As New Lager_Funktionen With {.LagerNummer = 1, .Hkz = "0001"}
+        Dim Werte = New Lager_Funktionen.DatenBerechnen(Lf)
+        Dim EK0 = Werte.GetLagerWert(Lager_Funktionen.DatenBerechnen.WertAls.ArtikelEk), Durch0 = Werte.GetLagerWert(Lager_Funktionen.DatenBerechnen.WertAls.Durchwert)
+        Dim ID = ArtikelAnlegen("L-400", 4.0)
+        Assert.True(Buchen(ID, Quatero.Lager.Buchen.BuchArt.Zugang, 10, 2.0))
+        Assert.True(Buchen(ID, Quatero.Lager.Buchen.BuchArt.Zugang, 10, 3.0))
+        Assert.Equal(80.0, Werte.GetLagerWert(Lager_Funktionen.DatenBerechnen.WertAls.ArtikelEk) - EK0, 6)
+        Assert.Equal(50.0, Werte.GetLagerWert(Lager_Funktionen.DatenBerechnen.WertAls.Durchwert) - Durch0, 6)
+    End Sub
+
+    <Fact>
+    Public Sub TheStockInfoShowsWhatIsOrderedPlannedAndAvailable()
+        Dim ID = ArtikelAnlegen("L-500", 1.0)
+        Assert.True(Buchen(ID, Quatero.Lager.Buchen.BuchArt.Zugang, 20, 1.0))
+        SqlConnect.RunSql("INSERT INTO BestellKopf (Nummer, BestellInfo, LieferDatum) VALUES ('B-500', 'AB 77', '2026-06-01')")
+        ' Ordered 7, 2 of them delivered; 3 planned from stock for order 77; a booked-out line no longer counts.
+        SqlConnect.RunSql("INSERT INTO BestellElemente (KopfNummer, LaufendeNummer, HKZ, BestellNummer, Stueck, LieferMenge, Bestellt, LagerMenge, LagerGebucht) VALUES " &
+                          "('B-500', 1, '0001', 'L-500', 7, 2, 1, 0, 0), ('B-500', 2, '0001', 'L-500', 0, 0, 0, 3, 0), ('B-500', 3, '0001', 'L-500', 0, 0, 0, 4, 1)")
+        Dim Lf As New Lager_Funktionen With {.LagerNummer = 1, .Hkz = "0001", .Bestellnr = "L-500", .VerplantBeiDisponibleAbziehen = True}
+        Dim Werte = New Lager_Funktionen.DatenBerechnen(Lf)
+        Assert.Equal({5.0, 3.0, 17.0}, {Werte.GetBestellteMenge(), Werte.GetVerplanteMenge(1, "77"), Werte.Artikel_GetLagerDisponibel()})
+        Assert.Equal(0.0, Werte.GetVerplanteMenge(1, "78"))
+        Assert.Equal(#6/1/2026#, Werte.GetLieferdatum())
+        Assert.Contains("Disponibel: 17", Werte.Get_Lager_Bestand_Info())
+    End Sub
+
+    <Fact>
+    Public Sub StockArticlesPickedByTheFilterAreShownThenDeletedWithTheirMovements()
+        Dim ID = ArtikelAnlegen("L-600", 1.0)
+        Assert.True(Buchen(ID, Quatero.Lager.Buchen.BuchArt.Zugang, 2, 1.0))
+        Dim Lf As New Lager_Funktionen
+        Assert.Equal("L-600", Lf.LagerArtikelLöschen(" 1=1 AND Artikel.Bestellnr >= 'L-600' AND Artikel.Bestellnr <= 'L-600'", False).Rows(0)("BestellNr"))
+        Lf.LagerArtikelLöschen(" 1=1 AND Artikel.Bestellnr >= 'L-600' AND Artikel.Bestellnr <= 'L-600'", True)
+        Assert.Equal(0, SqlConnect.GetData("SELECT * FROM LagerKopf WHERE ArtikelIdent=" & ID).Rows.Count)
+        Assert.Equal(0, SqlConnect.GetData("SELECT * FROM LagerBewegungsDaten WHERE ArtikelIdent=" & ID).Rows.Count)
+    End Sub
+
 End Class

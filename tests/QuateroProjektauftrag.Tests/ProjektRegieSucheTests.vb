@@ -34,6 +34,23 @@ Public Class ProjektRegieSucheTests
     End Sub
 
     <Fact>
+    Public Sub TheSearchOnSeveralThreadsFindsAnOrderByWordsOfItsHeadAndOfItsCustomer()
+        SqlConnect.RunSql("INSERT INTO Auftrag (AuftragNr, Datum, PROBEZ) VALUES ('P-30', '" & Date.Today.ToString("yyyy-MM-dd") & "', 'Bad Umbau')")
+        SqlConnect.RunSql("INSERT INTO Auftrag_Adr (Gruppe, AuftragNr, AuftragStatus, SonstKey, SuchName, Name1) VALUES (21, 'P-30', 0, '', 'HUBER', 'Anna Huber')")
+        SqlConnect.RunSql("INSERT INTO Auftrag (AuftragNr, Datum, PROBEZ) VALUES ('P-31', '" & Date.Today.ToString("yyyy-MM-dd") & "', 'Heizung')")
+        SqlConnect.RunSql("INSERT INTO Auftrag_Adr (Gruppe, AuftragNr, AuftragStatus, SonstKey, SuchName, Name1) VALUES (21, 'P-31', 0, '', 'HUBER', 'Anna Huber')")
+        VorgabeInt.SaveVorgabewert("AUFTR_MultiThreadingSuche", 1)
+        ' The user's stored date range of the search.
+        For Each Bereich In {New Quatero.Basis.Registry.RegistryStr, New Quatero.Basis.Registry.RegistryStr(Quatero.Basis.Registry.RegistrySection.Benutzer)}
+            Bereich.SaveSetting("ProjektSuche_DatumEingrenzung", "Aktuelles Jahr", "")
+        Next
+        Dim Suche As New evrovanProjektRegieSuche With {.ProgID = "T55", .VorgangArtWechselErlauben = True}
+        ' "huber" stands in the customer address of both orders, "bad" only in the head of P-30.
+        Assert.True(Suche.SucheStarten("huber bad", True, False))
+        Assert.Equal({"P", "P-30"}, {Suche.GewählterVorgang_Art, Suche.GewählterVorgang_AuftragNr})
+    End Sub
+
+    <Fact>
     Public Sub ASearchFieldTakenOutIsLeftOutOfThePlainSearch()
         Using Suche As New frmProjektauftragSuchen, Felder As New frmSuchfelderFestlegen
             Dim timer As New Timer With {.Interval = 50}

@@ -36,6 +36,33 @@ Public Class RegieDatenTests
         Assert.Equal(1, CInt(SqlConnect.GetOneValue("SELECT COUNT(*) FROM KT_ABA_Termin WHERE Nummer = 'A-7001'")))
     End Sub
 
+    ''' <summary>
+    ''' Lines put into a small order take the next running number, counter and position number;
+    ''' moving the lines makes room at the top, and the order total counts every line at the
+    ''' price the calculation kind picks (L: Vk1).
+    ''' </summary>
+    <Fact>
+    Public Sub NeueZeilenWerdenDurchnummeriertVerschobenUndSummiert()
+        SqlConnect.RunSql("INSERT INTO KleinteilKopf (Nummer, KalkulationsArt, AktuelleTerminNr, MWST) VALUES ('A-7002', 'L', '01', 0.19)")
+        Dim pos As New Positionsdaten("A-7002")
+        Assert.True(pos.AddArtikel_Material())
+        pos.Stueck = 2 : pos.Vk1 = 50 : pos.Vk2 = 99
+        pos.DatenSchreiben()
+        Assert.True(pos.AddArtikel_Lohn())
+        Assert.Equal({2L, 2L}, {CLng(pos.LaufendeNummer), CLng(pos.Zähler)})
+        Assert.Equal("002", pos.PositionsNummer)
+        pos.Stueck = 3 : pos.Vk1 = 40
+        pos.DatenSchreiben()
+
+        pos.Verschieben(1, 1)
+        Assert.Equal("2,3", String.Join(",", SqlConnect.GetData("SELECT LaufendeNummer FROM KleinteilElemente WHERE KopfNummer = 'A-7002' ORDER BY LaufendeNummer").Rows.Cast(Of DataRow).Select(Function(r) r(0))))
+
+        Dim summe As New Berechnungen("A-7002")
+        summe.VorgangSummeBerechnen(False)
+        Assert.Equal(220.0, summe.GesamtSumme)
+        Assert.Equal({100.0, 120.0}, {summe.GesamtMaterial, summe.GesamtLohn})
+    End Sub
+
 End Class
 
 ''' <summary>One SQL Server stand-in for all test classes.</summary>

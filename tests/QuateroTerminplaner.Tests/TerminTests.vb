@@ -292,4 +292,24 @@ Public Class TerminTests
         Assert.Equal({"A-4716", "Auftrag"}, {CStr(Aufträge.Rows(0)("Projekt")), CStr(Aufträge.Rows(0)("Aktueller Status"))})
     End Sub
 
+    <Fact>
+    Public Sub TheConfirmationWindowListsTheAppointmentWithItsMechanicAndCustomerForPrinting()
+        SqlConnect.RunSql("INSERT INTO Adressen (Nummer, Gruppe, SuchName, Name1, Ort) VALUES (4817, 1, 'BERG', 'Eva Berg', 'Ulm')")
+        Dim RessId = Monteur(48, "Brandt")
+        Dim Tm As New tpTermin With {.Anfang = #4/8/2026 9:00:00 AM#, .Ende = #4/8/2026 10:00:00 AM#, .Dauer = 1, .RessourceId = RessId,
+                                     .ProjektId = 1, .Beschreibung = "Heizung entlüften", .KdNr = 4817}
+        Tm.LfdNr = Tm.NeueLfdNr
+        Assert.True(Tm.TerminAnlegen(Nothing, {tpObjekt.GetObjekt(RessId)}, Nothing))
+        Termin(#4/8/2026 11:00:00 AM#, 1, RessId, {tpObjekt.GetObjekt(RessId)})   ' another one, not asked for
+
+        Using Fenster As New tpDruckenBestaetigung(Tm.ProjektId, Tm.LfdNr)
+            Fenster.Show()
+            Dim Zeile = CType(Fenster.Controls.Find("grdAuswahl", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).Single(Function(r) Not r.IsNewRow)
+            Assert.Equal({"Brandt", "Eva Berg", "Heizung entlüften"}, {CStr(Zeile.Cells("Monteur").Value), CStr(Zeile.Cells("KdName1").Value), CStr(Zeile.Cells("Beschreibung").Value)})
+        End Using
+        ' The print takes the ticked rows of this computer.
+        Dim Druck = tpConnect.SqlConnector.GetData("SELECT LfdNr FROM pm_BestaetigungDrucken WHERE Auswahl = 1 AND RechnerId = '" & tpConnect.SqlConnector.GetSqlComputerId().Replace("'", "''") & "'")
+        Assert.Equal(Tm.LfdNr, CInt(Druck.Rows.Cast(Of DataRow).Single()("LfdNr")))
+    End Sub
+
 End Class

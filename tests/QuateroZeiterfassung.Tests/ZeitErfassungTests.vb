@@ -1,4 +1,5 @@
 Imports Quatero.Basis.Datenbank
+Imports Quatero.ProjektRegieauftrag.Basis
 Imports Quatero.Zeiterfassung
 Imports Xunit
 
@@ -31,5 +32,73 @@ Public Class ZeitErfassungTests
         Assert.False(ZeitErfAllgemein.MonatsabschlussGebucht(703, #4/1/2026#))
         Assert.False(ZeitErfAllgemein.MonatsabschlussGebucht(704, #3/31/2026#))
     End Sub
+
+    ''' <summary>
+    ''' Employee 811 (40 an hour) and 812 work Tuesdays 07:00-16:00 by model; crew 9 holds both. Times go to the
+    ''' cost control (chkZeitenInKÜ); its success message is closed.
+    ''' </summary>
+    Private Shared Sub Stammdaten()
+        SqlConnect.RunSql("INSERT INTO Vorgaben (Feldname, Wert) VALUES ('chkZeitenInKÜ', 'True'); INSERT INTO Vorgaben (Feldname, Wert) VALUES ('chkÜStdAusbezahlen', '0')")
+        SqlConnect.RunSql("INSERT INTO ZF_Modelle_SollMonatsArbeitszeiten (Bezeichnung) VALUES ('Woche')")
+        Dim modell As Integer = SqlConnect.GetOneValue("SELECT MAX(ModellID) FROM ZF_Modelle_SollMonatsArbeitszeiten")
+        SqlConnect.RunSql("INSERT INTO ZeitErf_WochenModell (WochenID, Wochentag, KategorieID, Pause, Beginn, Ende, Aktiviert) VALUES (" & modell & ", 2, 1, 0.5, '1899-12-30 07:00:00.000', '1899-12-30 16:00:00.000', 1)")
+        For Each nr In {811, 812}
+            SqlConnect.RunSql("INSERT INTO Adressen (Nummer, Gruppe, SuchName, LohnkostenProStunde) VALUES (" & nr & ", 4, 'MA', " & If(nr = 811, 40, 30) & ")")
+            SqlConnect.RunSql("INSERT INTO ZF_Personal_SollArbeitszeiten (AdrGruppe, AdrNummer, ModellID, Jahr, FeiertageBezahlen) VALUES (4, " & nr & ", " & modell & ", 2026, 0)")
+            SqlConnect.RunSql("INSERT INTO Kolonnen_Zusammenstellung (FID_AdressNr, FID_AdressGrp, FID_KolonneID) VALUES (" & nr & ", 4, 9)")
+        Next
+    End Sub
+
+    Private Shared Function Buchung(datum As String, von As String, bis As String, stunden As Double) As ZeitErfBuchen
+        Return New ZeitErfBuchen(-1, "P", "P-ZF1", 811, 4, datum & " 00:00:00", "30.12.1899 " & von & ":00", "30.12.1899 " & bis & ":00", 0, stunden, 0, 1, "KST1",
+                                 1, ZeitErfAllgemein.ZeitErfSonderTypen.Normal, "Montage", 0, 0, -1, CDate("30.12.1899 " & von), CDate("30.12.1899 " & bis)) With {.blnNachrichtAnz = False}
+    End Function
+
+    <Fact>
+    Public Sub Buchen_MitarbeiterUndKolonne_SchreibtZeitenUndKostenueberwachung()
+        Dim kultur = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Dim meldungen As New List(Of String)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each dlg In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso f.Modal).ToList()
+                                       meldungen.Add(Texte(dlg))
+                                       dlg.Close()
+                                   Next
+                               End Sub
+        Quatero.Basis.App.IsTest = True ' the user comes from the program, not the Access host
+        Try
+            Stammdaten()
+            timer.Start()
+            Buchung("10.03.2026", "07:00", "12:00", 5).Buchen(ZeitErfBuchungsTypen.AnfangsEndzeit)
+            Buchung("11.03.2026", "13:00", "15:00", 2).KolonneBuchen(9, ZeitErfBuchungsTypen.AnfangsEndzeit)
+        Finally
+            timer.Dispose()
+            Threading.Thread.CurrentThread.CurrentCulture = kultur
+        End Try
+
+        Assert.Equal("811:5:40|811:2:40|812:2:30", Werte("SELECT AdrNummer, Menge, LohnkostenEinzel FROM ZF_Personal_Zeiten WHERE ProjektNr = 'P-ZF1' ORDER BY BuchungsDatum, AdrNummer"))
+        ' The employee's time is a wage cost of its project, at his hourly wage and linked to the time.
+        Assert.Equal("0:5:40:811", Werte("SELECT K.KostenArt, K.Menge, K.Einzelpreis, K.RessID FROM Projekt_Kostenstellen K JOIN ZF_OÜ_Link L ON L.Art = K.Art AND L.ProjektNr = K.ProjektNr AND L.LfdNr = K.LfdNr " &
+                                         "JOIN ZF_Personal_Zeiten Z ON Z.SatzID = L.SatzID WHERE Z.AdrNummer = 811 AND Z.Menge = 5"))
+        Assert.Equal(3, CInt(SqlConnect.GetOneValue("SELECT COUNT(*) FROM ZF_OÜ_Link WHERE ProjektNr = 'P-ZF1'")))
+        Assert.DoesNotContain(meldungen, Function(m) m.Contains("Fehler"))
+    End Sub
+
+    <Fact>
+    Public Sub Zeitueberschneidung_NurEchteUeberlappungDesselbenTages()
+        SqlConnect.RunSql("INSERT INTO ZF_Personal_Zeiten (AdrGruppe, AdrNummer, BuchungsDatum, Von, Bis, Menge) VALUES (4, 821, '2026-03-10 00:00:00.000', '1899-12-30 07:00:00.000', '1899-12-30 12:00:00.000', 5)")
+        Assert.Equal(1, ZeitErfAllgemein.Zeitueberschneidung(821, #3/10/2026#, "11:30", "13:00").Rows.Count)
+        Assert.Equal(0, ZeitErfAllgemein.Zeitueberschneidung(821, #3/10/2026#, "12:00", "00:00").Rows.Count)
+        Assert.Equal(0, ZeitErfAllgemein.Zeitueberschneidung(821, #3/11/2026#, "08:00", "09:00").Rows.Count)
+    End Sub
+
+    Private Shared Function Texte(c As Control) As String
+        Return c.Text & " " & String.Join(" ", c.Controls.Cast(Of Control).Select(Function(x) Texte(x)))
+    End Function
+
+    Private Shared Function Werte(sql As String) As String
+        Return String.Join("|", SqlConnect.GetData(sql).Rows.Cast(Of DataRow).Select(Function(r) String.Join(":", r.ItemArray)))
+    End Function
 
 End Class

@@ -76,4 +76,27 @@ Public Class DruckengineTests
         Assert.Equal({"1-1", "2-99999"}, schacht.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString & "-" & r(1).ToString).ToArray())
     End Sub
 
+    ''' <summary>
+    ''' A new set of print texts (frmEditHierarchieSettings, "Anlegen"): the dialog copies the
+    ''' standard set SDE under the new code and name.
+    ''' </summary>
+    <Fact>
+    Public Sub EinNeuerDrucktextsatzÜbernimmtDieStandardtexte()
+        Sql("INSERT INTO Auftrag_StandardTexte_Details (Feldname, Wert) VALUES ('DRK_133_SDE', 'Angebot')")
+        Using Dialog As New frmEingabeDruckStandardTextBez
+            Dialog.SetAnlegenModus()
+            Dim timer As New Windows.Forms.Timer With {.Interval = 50}
+            AddHandler timer.Tick, Sub()
+                                       timer.Stop()
+                                       Dialog.Controls.Find("strZielLKZ", True)(0).Text = "ENG"
+                                       Dialog.Controls.Find("strZielBez", True)(0).Text = "Englisch"
+                                       CType(Dialog.Controls.Find("cmdOK", True)(0), Windows.Forms.Button).PerformClick()
+                                   End Sub
+            timer.Start()
+            Dialog.ShowDialog()
+        End Using
+        Assert.Equal("Angebot", evrovanDruckStandardTexte.GetStandardText("ENG", "133"))
+        Assert.Equal("Englisch", CStr(SqlConnect.GetOneValue("SELECT Bezeichnung FROM Auftrag_StandardTexte WHERE ID = 'ENG'")))
+    End Sub
+
 End Class
