@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # Builds every part listed in Quatero.slnx, then runs each test assembly (bin/*.Tests) under Mono,
-# forms under Xvfb; an assembly that runs past 15 minutes counts as failed. Ends with the failed tests and one line "N passed, N failed"; exits non-zero on a build or test failure.
+# forms under Xvfb; an assembly that runs past 5 minutes counts as failed. Ends with the failed tests and one line "N passed, N failed"; exits non-zero on a build or test failure.
 set -u
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
@@ -10,7 +10,13 @@ runner="$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
 passed=0; failed=0; rc=0; failures=""
 for dll in bin/*.Tests/*.Tests.dll; do
   [ -e "$dll" ] || continue
-  out=$(timeout 900 xvfb-run -a mono "$runner" "$dll" -noshadow -parallel none 2>&1); code=$?
+  out=$(timeout 300 xvfb-run -a mono "$runner" "$dll" -noshadow -parallel none 2>&1); code=$?
+  # Mono can crash while xunit unloads the tests' AppDomain (its timer thread aborted in the middle of
+  # a sort becomes an unhandled exception): the assembly then reports no result, so it runs once more.
+  if ! echo "$out" | grep -q 'Total: '; then
+    echo "$out" | grep -vE '^\s*$' | tail -n 30; echo "no result from $dll: running it again"
+    out=$(timeout 300 xvfb-run -a mono "$runner" "$dll" -noshadow -parallel none 2>&1); code=$?
+  fi
   echo "$out" | grep -vE '^\s*$' | tail -n 30
   line=$(echo "$out" | grep -oE 'Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+' | tail -n 1)
   failures="$failures$(echo "$out" | grep -F -A4 "[FAIL]" | cut -c1-300)"$'\n'

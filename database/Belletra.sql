@@ -2949,3 +2949,110 @@ BEGIN
             AND k.RechungsDatum >= @VonDatum AND k.RechungsDatum <= @BisDatum) s
 END
 GO
+-- 020_BelleTraAdressen: the address fields that the batch screens offer (AdrStapelZuweisen, the
+-- preview's and the extended filter's field lists read its columns), under the names of Adressen,
+-- so a criterion on MasterTable.<field> runs in AdrGetStapel and a field is assigned by its name.
+IF OBJECT_ID(N'dbo.AdrAuswahlView') IS NULL
+EXEC (N'CREATE VIEW AdrAuswahlView AS SELECT Gruppe, Nummer, SuchName, Anrede, Name1, Name2, Name3, Strasse, Land, PLZ, Ort,
+    Telefon, Fax, Handy, eMail, Briefanrede, [zuHänden], Bankeinzung, Rabatt, Zahlungsfrist, Skontofrist, Skonto, [Bonität], Markiert, Anlagedatum
+    FROM Adressen')
+GO
+-- AdrInteresseStapelSetzen (AdrConnect.InteresseStapelSetzen, AdrStapelInteressen): gives the ticked
+-- addresses of the batch of @RechnerID the interest @InteressenBezID of their group
+-- (@InteresseSetzen 1) or takes it from them (0); @CountZeilen: the addresses changed.
+CREATE PROCEDURE [dbo].[AdrInteresseStapelSetzen] @RechnerID nvarchar(128), @InteresseSetzen int, @InteressenBezID int, @CountZeilen int = 0 OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF @InteresseSetzen = 1
+    BEGIN
+        SELECT @CountZeilen = COUNT(*) FROM AdrAuswahlStapel s INNER JOIN AdressenInteressenBezeichnungen b ON b.AdrInterBezID = @InteressenBezID AND b.AdrGruppe = s.Gruppe
+        WHERE s.RechnerId = @RechnerID AND s.Auswahl = 1
+          AND NOT EXISTS (SELECT AdrNr FROM [AdressenInteressen Neu] i WHERE i.AdrGruppe = s.Gruppe AND i.AdrNr = s.Nummer AND i.AdrInterBezID = @InteressenBezID)
+        INSERT INTO [AdressenInteressen Neu] (AdrGruppe, AdrNr, InteressenID, AdrInterBezID)
+        SELECT s.Gruppe, s.Nummer, b.InteressenID, b.AdrInterBezID
+        FROM AdrAuswahlStapel s INNER JOIN AdressenInteressenBezeichnungen b ON b.AdrInterBezID = @InteressenBezID AND b.AdrGruppe = s.Gruppe
+        WHERE s.RechnerId = @RechnerID AND s.Auswahl = 1
+          AND NOT EXISTS (SELECT AdrNr FROM [AdressenInteressen Neu] i WHERE i.AdrGruppe = s.Gruppe AND i.AdrNr = s.Nummer AND i.AdrInterBezID = @InteressenBezID)
+    END
+    ELSE
+    BEGIN
+        SELECT @CountZeilen = COUNT(*) FROM [AdressenInteressen Neu] i
+        WHERE i.AdrInterBezID = @InteressenBezID
+          AND EXISTS (SELECT ID FROM AdrAuswahlStapel s WHERE s.RechnerId = @RechnerID AND s.Auswahl = 1 AND s.Gruppe = i.AdrGruppe AND s.Nummer = i.AdrNr)
+        DELETE FROM [AdressenInteressen Neu]
+        WHERE AdrInterBezID = @InteressenBezID
+          AND EXISTS (SELECT ID FROM AdrAuswahlStapel s WHERE s.RechnerId = @RechnerID AND s.Auswahl = 1 AND s.Gruppe = [AdressenInteressen Neu].AdrGruppe AND s.Nummer = [AdressenInteressen Neu].AdrNr)
+    END
+END
+GO
+-- AdrFelderStapelZuweisen (AdrConnect.FelderStapelZuweisen, AdrStapelZuweisen): sets the field
+-- @FeldName of Adressen (with @UserDefNr 1 to 12 that user field of AdressenUserdef, its row made
+-- where missing) to @WertSQLConform (a quoted text or a bare number, as the screen writes it; the
+-- quotes are taken off and the value passed as a parameter) for the ticked addresses of the batch
+-- of @RechnerID; @CountZeilen: the addresses changed.
+CREATE PROCEDURE [dbo].[AdrFelderStapelZuweisen] @RechnerID nvarchar(128), @FeldName nvarchar(128), @WertSQLConform nvarchar(max), @UserDefNr int,
+    @CountZeilen int = 0 OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Wert nvarchar(max) = @WertSQLConform
+    IF LEN(@Wert) >= 2 AND LEFT(@Wert, 1) = N'''' AND RIGHT(@Wert, 1) = N''''
+        SET @Wert = REPLACE(SUBSTRING(@Wert, 2, LEN(@Wert) - 2), N'''''', N'''')
+    SELECT @CountZeilen = COUNT(*) FROM AdrAuswahlStapel s INNER JOIN Adressen a ON a.Gruppe = s.Gruppe AND a.Nummer = s.Nummer
+    WHERE s.RechnerId = @RechnerID AND s.Auswahl = 1
+    DECLARE @sql nvarchar(max)
+    IF @UserDefNr BETWEEN 1 AND 12
+    BEGIN
+        INSERT INTO AdressenUserdef (AdrGruppe, AdrNummer)
+        SELECT s.Gruppe, s.Nummer FROM AdrAuswahlStapel s INNER JOIN Adressen a ON a.Gruppe = s.Gruppe AND a.Nummer = s.Nummer
+        WHERE s.RechnerId = @RechnerID AND s.Auswahl = 1
+          AND NOT EXISTS (SELECT AdrNummer FROM AdressenUserdef u WHERE u.AdrGruppe = s.Gruppe AND u.AdrNummer = s.Nummer)
+        SET @sql = N'UPDATE AdressenUserdef SET Userdef' + CAST(@UserDefNr AS nvarchar(2)) + N' = @Wert'
+            + N' WHERE EXISTS (SELECT ID FROM AdrAuswahlStapel s WHERE s.RechnerId = @RechnerID AND s.Auswahl = 1 AND s.Gruppe = AdressenUserdef.AdrGruppe AND s.Nummer = AdressenUserdef.AdrNummer)'
+    END
+    ELSE
+        SET @sql = N'UPDATE Adressen SET [' + REPLACE(@FeldName, N']', N']]') + N'] = @Wert'
+            + N' WHERE EXISTS (SELECT ID FROM AdrAuswahlStapel s WHERE s.RechnerId = @RechnerID AND s.Auswahl = 1 AND s.Gruppe = Adressen.Gruppe AND s.Nummer = Adressen.Nummer)'
+    EXEC sp_executesql @sql, N'@Wert nvarchar(max), @RechnerID nvarchar(128)', @Wert = @Wert, @RechnerID = @RechnerID
+END
+GO
+-- AdrSucheBaum (AdrConnect.DatenSucheBaum, the search box of the address window): the addresses of
+-- @Gruppe whose Nummer or SuchName (@SuchFelderOption 1: or Name1, 2: or Name1 or Name2) is like
+-- each of the three terms (AdrConnect.SplittSuchbegriff; a leading "@" only marks a term typed
+-- with its own wildcards), with the counts of their tree sections as AdresseBaum.Nachlesen reads
+-- them. The module flags (the same on every row) offer the sections LiBraS keeps: invoices,
+-- sub-addresses, the till and, for customers, reservations.
+CREATE PROCEDURE [dbo].[AdrSucheBaum] @Gruppe int, @SuchBegriff nvarchar(255), @SuchBegriff2 nvarchar(255), @SuchBegriff3 nvarchar(255), @SuchFelderOption int = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF LEFT(@SuchBegriff, 1) = N'@' SET @SuchBegriff = SUBSTRING(@SuchBegriff, 2, 255)
+    SELECT x.*,
+        CAST(CASE WHEN x.AnzahlKontakte > 0 THEN 1 ELSE 0 END AS bit) AS KontaktAktiv, CAST(CASE WHEN x.AnzahlNotizen > 0 THEN 1 ELSE 0 END AS bit) AS NotizenAktiv,
+        CAST(CASE WHEN x.AnzahlSelektion > 0 THEN 1 ELSE 0 END AS bit) AS SelektionAktiv, CAST(CASE WHEN x.AnzahlInteressen > 0 THEN 1 ELSE 0 END AS bit) AS InteressenAktiv,
+        CAST(CASE WHEN x.AnzahlHyperlinks > 0 THEN 1 ELSE 0 END AS bit) AS HyperlinksAktiv,
+        CAST(1 AS bit) AS RechnungAktiv, CAST(1 AS bit) AS AdressUnteradressenAktiv, CAST(0 AS bit) AS AdressGroßeAnschriftAktiv,
+        CAST(CASE WHEN @Gruppe = 1 THEN 1 ELSE 0 END AS bit) AS ReservierungAktiv, CAST(1 AS bit) AS KasseAktiv, CAST(0 AS bit) AS AbosAktiv, CAST(0 AS bit) AS BestellungAktiv,
+        0 AS AnzahlAbos, 0 AS AnzahlBestellungen
+    FROM (SELECT a.Gruppe, a.Nummer, a.SuchName, a.Name1, a.Ort, a.Meldung,
+            (SELECT COUNT(*) FROM Telefon t WHERE t.AdrGruppe = a.Gruppe AND t.AdrNummer = a.Nummer) AS AnzahlKontakte,
+            (SELECT COUNT(*) FROM AdressenLogbuch l WHERE l.AdrGruppe = a.Gruppe AND l.AdrNummer = a.Nummer) AS AnzahlNotizen,
+            (SELECT COUNT(*) FROM AdressenUserdef u WHERE u.AdrGruppe = a.Gruppe AND u.AdrNummer = a.Nummer) AS AnzahlSelektion,
+            (SELECT COUNT(*) FROM [AdressenInteressen Neu] i WHERE i.AdrGruppe = a.Gruppe AND i.AdrNr = a.Nummer) AS AnzahlInteressen,
+            (SELECT COUNT(*) FROM AdressenHyperlinks h WHERE h.AdrGruppe = a.Gruppe AND h.AdrNummer = a.Nummer) AS AnzahlHyperlinks,
+            (SELECT COUNT(*) FROM KleinteilKopf k WHERE k.Gruppe = a.Gruppe AND k.KundenNummer = a.Nummer) AS AnzahlRechnungen,
+            (SELECT COUNT(*) FROM Adressen_UnterAdressen ua WHERE ua.HauptGruppe = a.Gruppe AND ua.HauptNummer = a.Nummer) AS AnzahlAdressUnteradressen,
+            (SELECT COUNT(*) FROM Artikel_KundenReservierung r WHERE r.KundenNr = a.Nummer AND a.Gruppe = 1) AS AnzahlReservierungen,
+            (SELECT COUNT(*) FROM KassenBelege b WHERE b.AdrGruppe = a.Gruppe AND b.AdrNummer = a.Nummer) AS AnzahlKassenBelege
+          FROM Adressen a
+          WHERE a.Gruppe = @Gruppe
+            AND (CAST(a.Nummer AS nvarchar(20)) LIKE @SuchBegriff OR ISNULL(a.SuchName, N'') LIKE @SuchBegriff
+                 OR (@SuchFelderOption >= 1 AND ISNULL(a.Name1, N'') LIKE @SuchBegriff) OR (@SuchFelderOption = 2 AND ISNULL(a.Name2, N'') LIKE @SuchBegriff))
+            AND (CAST(a.Nummer AS nvarchar(20)) LIKE @SuchBegriff2 OR ISNULL(a.SuchName, N'') LIKE @SuchBegriff2
+                 OR (@SuchFelderOption >= 1 AND ISNULL(a.Name1, N'') LIKE @SuchBegriff2) OR (@SuchFelderOption = 2 AND ISNULL(a.Name2, N'') LIKE @SuchBegriff2))
+            AND (CAST(a.Nummer AS nvarchar(20)) LIKE @SuchBegriff3 OR ISNULL(a.SuchName, N'') LIKE @SuchBegriff3
+                 OR (@SuchFelderOption >= 1 AND ISNULL(a.Name1, N'') LIKE @SuchBegriff3) OR (@SuchFelderOption = 2 AND ISNULL(a.Name2, N'') LIKE @SuchBegriff3))) x
+    ORDER BY x.Nummer
+END
+GO

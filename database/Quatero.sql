@@ -9966,3 +9966,911 @@ BEGIN
     DROP TABLE #DSGVO
 END
 GO
+-- 093_QuateroFiBu (LetzteBuchungen): the bookings of the last payment run of each workstation
+-- (RechnerId), as the grid shows them: the booking row (ID = its ID in DebiVerw_Buchungen /
+-- KrediVerw_Buchungen) and SqlTyp 'Insert' (booked) or 'Delete' (removed by the run). The payment
+-- runs (Debitoren_/Kreditoren_ZahlungsausgangBuchen) write it; *_BuchungenRueckgaengig undo it.
+IF OBJECT_ID(N'dbo.DebiVerw_Buchungslog') IS NULL
+CREATE TABLE [dbo].[DebiVerw_Buchungslog] (
+    [RechnerId] NVARCHAR(100) NOT NULL, [SqlTyp] NVARCHAR(10) NOT NULL,
+    [ID] INT NOT NULL, [KdNr] INT NULL, [VorgNr] NVARCHAR(10) NULL, [RechNr] NVARCHAR(10) NULL, [Datum] DATETIME NULL,
+    [Betrag] DECIMAL(18, 2) NULL, [KontoFiBu] NVARCHAR(MAX) NULL, [KontoEvrovan] NVARCHAR(MAX) NULL, [Bemerkung] NVARCHAR(MAX) NULL,
+    [OPBerechnung] BIT NULL, [FiBuGebucht] BIT NULL, [KST] NVARCHAR(MAX) NULL)
+GO
+IF OBJECT_ID(N'dbo.KrediVerw_Buchungslog') IS NULL
+CREATE TABLE [dbo].[KrediVerw_Buchungslog] (
+    [RechnerId] NVARCHAR(100) NOT NULL, [SqlTyp] NVARCHAR(10) NOT NULL,
+    [ID] BIGINT NOT NULL, [LiefNr] INT NULL, [VorgNr] NVARCHAR(MAX) NULL, [RechNr] NVARCHAR(MAX) NULL, [Datum] DATETIME NULL,
+    [Betrag] DECIMAL(18, 2) NULL, [KontoFiBu] NVARCHAR(MAX) NULL, [KontoEvrovan] NVARCHAR(MAX) NULL, [Bemerkung] NVARCHAR(MAX) NULL,
+    [OPBerechnung] BIT NULL, [FiBuGebucht] BIT NULL, [Tag] NVARCHAR(MAX) NULL, [KST] NVARCHAR(MAX) NULL)
+GO
+-- The payment run as before, now logging its bookings for the workstation (its earlier run's log is dropped).
+ALTER PROCEDURE [dbo].[Debitoren_ZahlungsausgangBuchen] @ZahlDatum datetime, @ZahlGegenKonto nvarchar(50), @SkontoGegenKonto nvarchar(50),
+    @MinderungGegenKonto nvarchar(50), @SicherheitGegenKonto nvarchar(50), @RechnerId nvarchar(100), @ZahlTyp int, @Konto nvarchar(255)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @LetzteID int
+    SELECT @LetzteID = ISNULL(MAX(ID), 0) FROM DebiVerw_Buchungen
+    INSERT INTO DebiVerw_Buchungen (RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+    SELECT RechNr, KdNr, VorgNr, @ZahlDatum, Zahlbetrag, @ZahlGegenKonto, 'Zahlungseingang', @Konto, 1, 0
+    FROM DebiVerw_TempAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(Zahlbetrag, 0) <> 0
+    INSERT INTO DebiVerw_Buchungen (RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+    SELECT RechNr, KdNr, VorgNr, @ZahlDatum, SkontoEingabe, @SkontoGegenKonto, 'Skonto', @Konto, 1, 0
+    FROM DebiVerw_TempAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(SkontoEingabe, 0) <> 0
+    INSERT INTO DebiVerw_Buchungen (RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+    SELECT RechNr, KdNr, VorgNr, @ZahlDatum, MinderungEingabe, @MinderungGegenKonto, 'Minderung', @Konto, 1, 0
+    FROM DebiVerw_TempAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(MinderungEingabe, 0) <> 0
+    INSERT INTO DebiVerw_Buchungen (RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+    SELECT RechNr, KdNr, VorgNr, @ZahlDatum, SicherheitEingabe, @SicherheitGegenKonto, 'Sicherheit', @Konto, 1, 0
+    FROM DebiVerw_TempAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(SicherheitEingabe, 0) <> 0
+    DELETE FROM DebiVerw_TempAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1
+    DELETE FROM DebiVerw_Buchungslog WHERE RechnerId = @RechnerId
+    INSERT INTO DebiVerw_Buchungslog (RechnerId, SqlTyp, ID, KdNr, VorgNr, RechNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht, KST)
+    SELECT @RechnerId, 'Insert', ID, KdNr, VorgNr, RechNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht, KST
+    FROM DebiVerw_Buchungen WHERE ID > @LetzteID
+END
+GO
+ALTER PROCEDURE [dbo].[Kreditoren_ZahlungsausgangBuchen] @ZahlDatum datetime, @ZahlGegenKonto nvarchar(50), @SkontoGegenKonto nvarchar(50),
+    @MinderungGegenKonto nvarchar(50), @RechnerId nvarchar(100), @ZahlTyp int, @Konto nvarchar(255)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @LetzteID bigint
+    SELECT @LetzteID = ISNULL(MAX(ID), 0) FROM KrediVerw_Buchungen
+    DELETE FROM KrediVerw_Buchungslog WHERE RechnerId = @RechnerId
+    INSERT INTO KrediVerw_Buchungen (RechNr, LiefNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+    SELECT RechNr, LiefNr, 'NO_Vorg', @ZahlDatum, Zahlbetrag, @ZahlGegenKonto, 'Zahlungsausgang', @Konto, 1, 0
+    FROM KrediVerw_Temp_RechnungAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(Zahlbetrag, 0) <> 0
+    INSERT INTO KrediVerw_Buchungen (RechNr, LiefNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+    SELECT RechNr, LiefNr, 'NO_Vorg', @ZahlDatum, Skonto, @SkontoGegenKonto, 'Skonto', @Konto, 1, 0
+    FROM KrediVerw_Temp_RechnungAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(Skonto, 0) <> 0
+    INSERT INTO KrediVerw_Buchungen (RechNr, LiefNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
+    SELECT RechNr, LiefNr, 'NO_Vorg', @ZahlDatum, Minderung, @MinderungGegenKonto, 'Minderung', @Konto, 1, 0
+    FROM KrediVerw_Temp_RechnungAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(Minderung, 0) <> 0
+    INSERT INTO KrediVerw_Buchungslog (RechnerId, SqlTyp, ID, LiefNr, VorgNr, RechNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht, Tag, KST)
+    SELECT @RechnerId, 'Insert', ID, LiefNr, VorgNr, RechNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht, Tag, KST
+    FROM KrediVerw_Buchungen WHERE ID > @LetzteID
+    INSERT INTO KrediVerw_Buchungslog (RechnerId, SqlTyp, ID, LiefNr, VorgNr, RechNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht, Tag, KST)
+    SELECT @RechnerId, 'Delete', b.ID, b.LiefNr, b.VorgNr, b.RechNr, b.Datum, b.Betrag, b.KontoFiBu, b.KontoEvrovan, b.Bemerkung, b.OPBerechnung, b.FiBuGebucht, b.Tag, b.KST
+    FROM KrediVerw_Buchungen b WHERE b.Tag = 'SkontoVorschlag'
+      AND EXISTS (SELECT ID FROM KrediVerw_Temp_RechnungAuswahlErweitert t WHERE t.RechnerId = @RechnerId AND t.Auswahl = 1 AND t.RechNr = b.RechNr AND t.LiefNr = b.LiefNr)
+    DELETE FROM KrediVerw_Buchungen WHERE Tag = 'SkontoVorschlag'
+      AND EXISTS (SELECT ID FROM KrediVerw_Temp_RechnungAuswahlErweitert t WHERE t.RechnerId = @RechnerId AND t.Auswahl = 1 AND t.RechNr = KrediVerw_Buchungen.RechNr AND t.LiefNr = KrediVerw_Buchungen.LiefNr)
+    DELETE FROM KrediVerw_Temp_RechnungAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1
+END
+GO
+-- Debitoren_BuchungenRueckgaengig (LetzteBuchungen, "Zurücksetzen"): undoes the logged bookings of
+-- the workstation: the booked rows are deleted, removed rows booked again; the log is emptied.
+CREATE PROCEDURE [dbo].[Debitoren_BuchungenRueckgaengig] @RechnerId nvarchar(100)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM DebiVerw_Buchungen WHERE ID IN (SELECT ID FROM DebiVerw_Buchungslog WHERE RechnerId = @RechnerId AND SqlTyp = 'Insert')
+    INSERT INTO DebiVerw_Buchungen (RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht, KST)
+    SELECT RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht, KST
+    FROM DebiVerw_Buchungslog WHERE RechnerId = @RechnerId AND SqlTyp = 'Delete'
+    DELETE FROM DebiVerw_Buchungslog WHERE RechnerId = @RechnerId
+END
+GO
+-- Kreditoren_BuchungenRueckgaengig: the same for the creditors' bookings.
+CREATE PROCEDURE [dbo].[Kreditoren_BuchungenRueckgaengig] @RechnerId nvarchar(100)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM KrediVerw_Buchungen WHERE ID IN (SELECT ID FROM KrediVerw_Buchungslog WHERE RechnerId = @RechnerId AND SqlTyp = 'Insert')
+    INSERT INTO KrediVerw_Buchungen (RechNr, LiefNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht, Tag, KST)
+    SELECT RechNr, LiefNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht, Tag, KST
+    FROM KrediVerw_Buchungslog WHERE RechnerId = @RechnerId AND SqlTyp = 'Delete'
+    DELETE FROM KrediVerw_Buchungslog WHERE RechnerId = @RechnerId
+END
+GO
+
+-- ArtikelPreis (087 Preise.ArtikelPreis): the prices of one article (@IN_Nummer) as the order,
+-- small-order and stock-order screens take them. EK: with @IN_EKArt 2 the average purchase price
+-- of the receipts since @IN_LetzteInventur (as Lager_DurchEKBerechnen) where there are any, else
+-- the stored EK, else as ArtikelEkBerechen gets it: the net price, or the list price (Brutto,
+-- else Werks) times the discount group's multiplier (1 - Rabatt / 100). PreisArt names the price
+-- it rests on (Netto, Brutto, Werks). The list price: the customer's price group's price
+-- (ArtikelPreise) where there is one, else the fixed list price (VKListeFest) or Brutto, plus the
+-- copper surcharge (CU weight per 100 at @IN_Kupferpreis) with @IN_MitKupfer. Surcharges and
+-- their groups: the article's discount group (RabattGruppen of its HKZ), its fixed multipliers
+-- (AuftragZuschlagsMultiFest, RegieZuschlagsMultiFest) first. Per unit with
+-- @IN_PreisPerBeruecksichtigen; times @IN_WährungsFaktor when the project's currency isn't the
+-- house currency; with @IN_PreiseRunden to cents (EK to 3 places with @IN_EkMitDreiNachkomma,
+-- small orders, @IN_AufrufVonModul 1, to 4).
+CREATE PROCEDURE [dbo].[ArtikelPreis] @IN_Nummer int, @IN_HKZ varchar(4) = '', @IN_BestellNr varchar(30) = '', @IN_PreisGruppe varchar(255) = '',
+    @IN_PreiseRunden bit = 1, @IN_MitRundungstabelle bit = 0, @IN_MitKupfer bit = 0, @IN_PreisPerBeruecksichtigen bit = 0,
+    @IN_Kupferpreis float = 0, @IN_Hauswährung int = 0, @IN_Projektwährung int = 0, @IN_WährungsFaktor float = 1, @IN_EKArt int = 1,
+    @IN_LetzteInventur datetime = NULL, @IN_GewünschterPreis int = 0, @IN_EkMitDreiNachkomma bit = 0,
+    @IN_ZuschlagsMultiAuchFuerListe bit = 0, @IN_AufrufVonModul int = 0,
+    @OUT_EK float OUTPUT, @OUT_EKMulti float OUTPUT, @OUT_VKListe float OUTPUT, @OUT_VKZuschlagAuftrag float OUTPUT,
+    @OUT_VKZuschlagKleinteile float OUTPUT, @OUT_VKMultiAuftrag float OUTPUT, @OUT_VKMultiKleinteile float OUTPUT,
+    @OUT_PreisArt varchar(15) OUTPUT, @OUT_Rab_ZuschlagGruppeAuftrag varchar(3) OUTPUT, @OUT_Rab_ZuschlagGruppeKleinteile varchar(3) OUTPUT,
+    @OUT_ZuschlagGruppe varchar(3) OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Brutto float, @Netto float, @Werks float, @EK float, @VKListe float, @Fest bit, @Per float, @CU float, @Rabatt float,
+        @HKZ varchar(255), @Ident int, @Teiler float, @Faktor float = 1, @StellenEK int, @StellenVK int, @DurchEK float
+    SELECT @Ident = a.Nummer, @HKZ = a.HKZ, @Brutto = ISNULL(a.Brutto, 0), @Netto = ISNULL(a.Netto, 0), @Werks = ISNULL(a.Werks, 0), @EK = ISNULL(a.EK, 0),
+        @VKListe = ISNULL(a.VKListe, 0), @Fest = ISNULL(a.VKListeFest, 0), @Per = ISNULL(a.PreisPer, 0), @CU = ISNULL(a.CU_Gewicht, 0),
+        @Rabatt = ISNULL(r.Rabatt, 0), @OUT_VKZuschlagAuftrag = ISNULL(r.Zuschlag, 0), @OUT_VKZuschlagKleinteile = ISNULL(r.ZuschlagKleinteile, 0),
+        @OUT_VKMultiAuftrag = ISNULL(NULLIF(a.AuftragZuschlagsMultiFest, 0), 1 + ISNULL(r.Zuschlag, 0) / 100),
+        @OUT_VKMultiKleinteile = ISNULL(NULLIF(a.RegieZuschlagsMultiFest, 0), 1 + ISNULL(r.ZuschlagKleinteile, 0) / 100),
+        @OUT_Rab_ZuschlagGruppeAuftrag = ISNULL(r.ZuschlagGruppe, ''), @OUT_Rab_ZuschlagGruppeKleinteile = ISNULL(r.ZuschlagGruppeKleinteile, ''),
+        @OUT_ZuschlagGruppe = ISNULL(a.ZuschlGr, '')
+    FROM Artikel a LEFT JOIN RabattGruppen r ON r.HKZ = a.HKZ AND r.Nummer = a.RabattGr
+    WHERE a.Nummer = @IN_Nummer
+    IF @Ident IS NULL RETURN
+    SET @OUT_PreisArt = CASE WHEN @Netto <> 0 THEN 'Netto' WHEN @Brutto <> 0 THEN 'Brutto' WHEN @Werks <> 0 THEN 'Werks' ELSE '' END
+    IF @EK = 0 SET @EK = CASE WHEN @Netto <> 0 THEN @Netto WHEN @Brutto <> 0 THEN @Brutto ELSE @Werks END * CASE WHEN @Netto <> 0 THEN 1 ELSE 1 - @Rabatt / 100 END
+    IF @IN_EKArt = 2
+    BEGIN
+        SELECT @DurchEK = SUM(b.Zugang * b.EK_PREIS) / NULLIF(SUM(b.Zugang), 0)
+        FROM LagerBewegungsDaten b INNER JOIN LagerKopf k ON b.LagerArtikelIdent = k.LagerArtikelIdent
+        WHERE k.ArtikelIdent = @Ident AND b.Zugang > 0 AND b.Eingangsdatum >= ISNULL(@IN_LetzteInventur, '19000101')
+        IF ISNULL(@DurchEK, 0) <> 0 SET @EK = @DurchEK * CASE WHEN @Per > 0 THEN @Per ELSE 1 END
+    END
+    SET @VKListe = CASE WHEN @Fest = 1 THEN @VKListe ELSE @Brutto END
+    IF ISNULL(@IN_PreisGruppe, '') <> '' AND EXISTS (SELECT 1 FROM ArtikelPreise WHERE ArtikelIdent = @Ident AND PreisGruppe = @IN_PreisGruppe)
+        SELECT @VKListe = ISNULL(Preis, 0) FROM ArtikelPreise WHERE ArtikelIdent = @Ident AND PreisGruppe = @IN_PreisGruppe
+    IF @IN_MitKupfer = 1 SET @VKListe = @VKListe + @CU * ISNULL(@IN_Kupferpreis, 0) / 100
+    SET @OUT_EKMulti = CASE WHEN @VKListe <> 0 AND @EK <> 0 THEN @EK / @VKListe ELSE 1 END
+    SET @Teiler = CASE WHEN @IN_PreisPerBeruecksichtigen = 1 AND @Per > 0 THEN @Per ELSE 1 END
+    IF ISNULL(@IN_Hauswährung, 0) <> ISNULL(@IN_Projektwährung, 0) SET @Faktor = ISNULL(NULLIF(@IN_WährungsFaktor, 0), 1)
+    SET @StellenVK = CASE WHEN @IN_PreiseRunden = 0 THEN 10 WHEN @IN_AufrufVonModul = 1 THEN 4 ELSE 2 END
+    SET @StellenEK = CASE WHEN @StellenVK = 2 AND @IN_EkMitDreiNachkomma = 1 THEN 3 ELSE @StellenVK END
+    SET @OUT_EK = ROUND(@EK * @Faktor / @Teiler, @StellenEK)
+    SET @OUT_VKListe = ROUND(@VKListe * @Faktor / @Teiler, @StellenVK)
+END
+GO
+-- Recalculates the stored purchase prices (Preise.Wartung.EkPreiseRechnen, and after a Datanorm
+-- import): the articles of the dealer @IN_HKZ and discount group @IN_RabattGrp ('*': all) whose
+-- prices changed on or after @IN_PreisAenderungDatum and whose EK isn't fixed (EKFest) get EK =
+-- the net price, or else the list price (Brutto, else Werks) times EKMulti: @IN_EkMulti, or for
+-- -1 the discount group's 1 - Rabatt / 100.
+CREATE PROCEDURE [dbo].[ArtikelEkBerechen] @IN_HKZ varchar(4) = '*', @IN_RabattGrp varchar(255) = '*', @IN_EkMulti float = -1,
+    @IN_PreisAenderungDatum datetime = '19800101'
+AS
+BEGIN
+    SET NOCOUNT ON
+    UPDATE Artikel SET EKMulti = CASE WHEN @IN_EkMulti >= 0 THEN @IN_EkMulti
+            ELSE 1 - ISNULL((SELECT r.Rabatt FROM RabattGruppen r WHERE r.HKZ = Artikel.HKZ AND r.Nummer = Artikel.RabattGr), 0) / 100 END
+    WHERE (@IN_HKZ = '*' OR HKZ = @IN_HKZ) AND (@IN_RabattGrp = '*' OR RabattGr = @IN_RabattGrp) AND ISNULL(EKFest, 0) = 0
+      AND ISNULL(PreisAenderungsDatum, AnlageDatum) >= @IN_PreisAenderungDatum
+    UPDATE Artikel SET EK = CASE WHEN ISNULL(Netto, 0) <> 0 THEN Netto ELSE ISNULL(NULLIF(Brutto, 0), ISNULL(Werks, 0)) * EKMulti END
+    WHERE (@IN_HKZ = '*' OR HKZ = @IN_HKZ) AND (@IN_RabattGrp = '*' OR RabattGr = @IN_RabattGrp) AND ISNULL(EKFest, 0) = 0
+      AND ISNULL(PreisAenderungsDatum, AnlageDatum) >= @IN_PreisAenderungDatum
+END
+GO
+-- The article text search table (Artikel_TextSucheAufbauen, 087 and the settings of 068): one row
+-- per article that isn't deleted with its numbers and texts in capitals, built anew.
+IF OBJECT_ID(N'dbo.Artikel_TextSuche') IS NULL
+CREATE TABLE [dbo].[Artikel_TextSuche] ([ArtikelIdent] INT NOT NULL PRIMARY KEY, [HKZ] VARCHAR(255) NULL, [SuchText] NVARCHAR(MAX) NULL)
+GO
+CREATE PROCEDURE [dbo].[Artikel_TextSuche_Aufbauen]
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM Artikel_TextSuche
+    INSERT INTO Artikel_TextSuche (ArtikelIdent, HKZ, SuchText)
+    SELECT Nummer, HKZ, UPPER(ISNULL(BestellNr, '') + ' ' + ISNULL(ArtikelNummer, '') + ' ' + ISNULL(MatchCode, '') + ' ' + ISNULL(Text1, '') + ' '
+        + ISNULL(Text2, '') + ' ' + ISNULL(Text3, '') + ' ' + ISNULL(AlternativeArtikelNr, '') + ' ' + ISNULL(EuroArtikelNr, '') + ' ' + ISNULL(HerstellerNr, ''))
+    FROM Artikel WHERE ISNULL(Gelöscht, 0) = 0
+END
+GO
+-- 055 project search on one thread (frmProjektauftragSuchen.Suchen): the head and address part
+-- searches over all dates, kept to the fields of @AuftragFelder/@AdrFelder (bits as in the part
+-- searches above; the four address slots share @AdrFelder), then merged into
+-- TMPAuftragSucheErgebnis; @InitResults takes every order.
+CREATE PROCEDURE [dbo].[NETAuftrag_ProjektauftragSuchenV3] @ProgID varchar(20), @Suchbegriff varchar(100), @ListeBearbeitungsstatus varchar(400),
+    @AuftragStatus smallint, @EnthältHKZ varchar(10), @EnthältBestellNr varchar(50), @InitResults bit, @AdrFelder int, @AuftragFelder int
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @Von datetime = '1899-12-31', @Bis datetime = '2199-12-31', @Begriff varchar(100) = ISNULL(@Suchbegriff, '')
+    IF @InitResults = 1 SET @Begriff = ''
+    DELETE FROM TMPAuftragSucheTeil WHERE ProgID = @ProgID
+    EXEC NETAuftrag_ProjektKopfdatenSuchen @ProgID, @Begriff, @ListeBearbeitungsstatus, @AuftragStatus, @EnthältHKZ, @EnthältBestellNr, @InitResults, 1, @Von, @Bis
+    EXEC NETAuftrag_ProjektAdressdatenSuchen @ProgID, @Begriff, @ListeBearbeitungsstatus, @AuftragStatus, @EnthältHKZ, @EnthältBestellNr, @InitResults, 1, @Von, @Bis
+    IF @InitResults = 0
+    BEGIN
+        UPDATE TMPAuftragSucheTeil SET AuftragFelder = AuftragFelder & @AuftragFelder, Adresse1Felder = Adresse1Felder & @AdrFelder,
+            Adresse2Felder = Adresse2Felder & @AdrFelder, Adresse3Felder = Adresse3Felder & @AdrFelder, Adresse4Felder = Adresse4Felder & @AdrFelder
+        WHERE ProgID = @ProgID
+        DELETE FROM TMPAuftragSucheTeil WHERE ProgID = @ProgID AND AuftragFelder = 0 AND Adresse1Felder = 0 AND Adresse2Felder = 0
+            AND Adresse3Felder = 0 AND Adresse4Felder = 0
+    END
+    EXEC NETAuftrag_EndeProjektSuche @ProgID, @Begriff
+END
+GO
+-- 055 Regie search: the small orders (KleinteilKopf) of kind @AuftragStatus (-1 any, 1000 the
+-- invoices 1, 3, 7) in which every word of @Suchbegriff stands, as Herkunft 'R' rows of
+-- TMPAuftragSucheErgebnis, with the same field bits as the project search (customer = Adresse1,
+-- site B_ = Adresse3, postal P_ = Adresse4); @InitResult takes all. Small orders have no
+-- processing status, so @ListeBearbeitungsstatus does not apply.
+CREATE PROCEDURE [dbo].[NETRegie_RegieauftragSuchen] @ProgID varchar(20), @Suchbegriff varchar(100), @ListeBearbeitungsstatus varchar(400),
+    @AuftragStatus smallint, @InitResult bit
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM TMPAuftragSucheErgebnis WHERE ProgID = @ProgID AND Herkunft = 'R'
+    CREATE TABLE #RTreffer (Nummer varchar(10), WortNr int, A1 int, A3 int, A4 int, K int)
+    DECLARE @Rest varchar(100) = LTRIM(RTRIM(REPLACE(ISNULL(@Suchbegriff, ''), '*', '%'))), @Wort varchar(100), @M varchar(102), @Nr int = 0, @p int, @i int = 1
+    IF @InitResult = 1 SET @Rest = ''
+    WHILE @Nr = 0 OR @Rest <> ''
+    BEGIN
+        SET @p = CHARINDEX(' ', @Rest)
+        IF @p = 0 BEGIN SET @Wort = @Rest SET @Rest = '' END
+        ELSE BEGIN SET @Wort = LEFT(@Rest, @p - 1) SET @Rest = LTRIM(SUBSTRING(@Rest, @p + 1, 100)) END
+        SET @Nr = @Nr + 1
+        SET @M = '%' + @Wort + '%'
+        INSERT INTO #RTreffer (Nummer, WortNr, A1, A3, A4, K)
+        SELECT s.Nummer, @Nr, s.A1, s.A3, s.A4, s.K FROM (
+            SELECT k.Nummer,
+                CASE WHEN k.Suchname LIKE @M THEN 1 ELSE 0 END + CASE WHEN k.Anrede LIKE @M THEN 4 ELSE 0 END
+                + CASE WHEN k.Name1 LIKE @M THEN 8 ELSE 0 END + CASE WHEN k.Name2 LIKE @M THEN 16 ELSE 0 END
+                + CASE WHEN k.Telefon LIKE @M THEN 32 ELSE 0 END + CASE WHEN k.Strasse LIKE @M THEN 128 ELSE 0 END
+                + CASE WHEN k.PLZ LIKE @M THEN 256 ELSE 0 END + CASE WHEN k.Ort LIKE @M THEN 512 ELSE 0 END
+                + CASE WHEN CAST(k.KundenNummer AS varchar(20)) LIKE @M THEN 1024 ELSE 0 END + CASE WHEN k.Handy LIKE @M THEN 4096 ELSE 0 END AS A1,
+                CASE WHEN k.B_Suchname LIKE @M THEN 1 ELSE 0 END + CASE WHEN k.B_Anrede LIKE @M THEN 4 ELSE 0 END
+                + CASE WHEN k.B_Name1 LIKE @M THEN 8 ELSE 0 END + CASE WHEN k.B_Name2 LIKE @M THEN 16 ELSE 0 END
+                + CASE WHEN k.B_Telefon LIKE @M THEN 32 ELSE 0 END + CASE WHEN k.B_Strasse LIKE @M THEN 128 ELSE 0 END
+                + CASE WHEN k.B_PLZ LIKE @M THEN 256 ELSE 0 END + CASE WHEN k.B_Ort LIKE @M THEN 512 ELSE 0 END
+                + CASE WHEN CAST(k.B_KundenNummer AS varchar(20)) LIKE @M THEN 1024 ELSE 0 END + CASE WHEN k.B_Handy LIKE @M THEN 4096 ELSE 0 END AS A3,
+                CASE WHEN k.P_Suchname LIKE @M THEN 1 ELSE 0 END + CASE WHEN k.P_Anrede LIKE @M THEN 4 ELSE 0 END
+                + CASE WHEN k.P_Name1 LIKE @M THEN 8 ELSE 0 END + CASE WHEN k.P_Name2 LIKE @M THEN 16 ELSE 0 END
+                + CASE WHEN k.P_Telefon LIKE @M THEN 32 ELSE 0 END + CASE WHEN k.P_Strasse LIKE @M THEN 128 ELSE 0 END
+                + CASE WHEN k.P_PLZ LIKE @M THEN 256 ELSE 0 END + CASE WHEN k.P_Ort LIKE @M THEN 512 ELSE 0 END
+                + CASE WHEN CAST(k.P_KundenNummer AS varchar(20)) LIKE @M THEN 1024 ELSE 0 END AS A4,
+                CASE WHEN k.Nummer LIKE @M THEN 2097153 ELSE 0 END + CASE WHEN k.Bezeichnung LIKE @M THEN 2 ELSE 0 END
+                + CASE WHEN k.Sachbearbeiter LIKE @M THEN 4 ELSE 0 END + CASE WHEN k.AngebotsNummer LIKE @M THEN 64 ELSE 0 END
+                + CASE WHEN k.RechnungNummer LIKE @M THEN 128 ELSE 0 END + CASE WHEN k.Gewerk LIKE @M THEN 512 ELSE 0 END AS K
+            FROM KleinteilKopf k
+            WHERE @AuftragStatus = -1 OR k.Art = @AuftragStatus OR (@AuftragStatus = 1000 AND k.Art IN (1, 3, 7))) s
+        WHERE s.A1 + s.A3 + s.A4 + s.K <> 0
+    END
+    INSERT INTO TMPAuftragSucheErgebnis (ProgID, Herkunft, AuftragNr, Datum, AuftragStatus, StatusText, Bezeichnung, Gewerk,
+        SuchnameAdr1, SuchnameAdr3, SuchnameAdr4, AngebotNr, RechnungNr, Sachbearbeiter, DruckDatumAngebot, DruckDatumRechnung,
+        Adresse1Felder, Adresse2Felder, Adresse3Felder, Adresse4Felder, AuftragFelder, DatumFelder, SuchbegriffeGefunden)
+    SELECT @ProgID, 'R', k.Nummer, k.ErfassungsDatum, k.Art,
+        CASE k.Art WHEN 0 THEN 'Angebot' WHEN 1 THEN 'Rechnung' WHEN 2 THEN 'Lieferschein' WHEN 3 THEN 'Sammelrechnung' WHEN 4 THEN 'Gutschrift'
+            WHEN 5 THEN 'Arbeitsauftrag' WHEN 6 THEN 'Wartungsauftrag' WHEN 7 THEN 'Wartungsrechnung' WHEN 8 THEN 'Auftrag' END,
+        k.Bezeichnung, k.Gewerk, k.Suchname, k.B_Suchname, k.P_Suchname, k.AngebotsNummer, k.RechnungNummer, k.Sachbearbeiter,
+        k.AG_GedrucktAm, k.RG_GedrucktAm, 0, 0, 0, 0, 0, 0, t.Anzahl
+    FROM (SELECT Nummer, COUNT(DISTINCT WortNr) AS Anzahl FROM #RTreffer GROUP BY Nummer) t INNER JOIN KleinteilKopf k ON k.Nummer = t.Nummer
+    WHERE t.Anzahl >= @Nr
+    WHILE @i <= @Nr
+    BEGIN
+        UPDATE TMPAuftragSucheErgebnis SET
+            Adresse1Felder = Adresse1Felder | ISNULL((SELECT t.A1 FROM #RTreffer t WHERE t.WortNr = @i AND t.Nummer = TMPAuftragSucheErgebnis.AuftragNr), 0),
+            Adresse3Felder = Adresse3Felder | ISNULL((SELECT t.A3 FROM #RTreffer t WHERE t.WortNr = @i AND t.Nummer = TMPAuftragSucheErgebnis.AuftragNr), 0),
+            Adresse4Felder = Adresse4Felder | ISNULL((SELECT t.A4 FROM #RTreffer t WHERE t.WortNr = @i AND t.Nummer = TMPAuftragSucheErgebnis.AuftragNr), 0),
+            AuftragFelder = AuftragFelder | ISNULL((SELECT t.K FROM #RTreffer t WHERE t.WortNr = @i AND t.Nummer = TMPAuftragSucheErgebnis.AuftragNr), 0)
+        WHERE ProgID = @ProgID AND Herkunft = 'R'
+        SET @i = @i + 1
+    END
+    DROP TABLE #RTreffer
+END
+GO
+-- 023 order tool (ABA_Kopf_Temp_Erzeugen for the order tool): the order list of this program
+-- instance as KT_ABA_TempKopfDaten_Erzeugen fills it, without the cloud flag.
+CREATE PROCEDURE [dbo].[KT_ABA_TempKopfDaten_Erzeugen_2] @IN_ProgID nvarchar(255), @IN_AllesMarkieren bit, @In_AnzTage int
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC KT_ABA_TempKopfDaten_Erzeugen @IN_ProgID, @IN_AllesMarkieren, @In_AnzTage, 0
+END
+GO
+-- 023/097 timesheet (RegieAuftrag.GetStundenZettelDt): the hours booked online (KT_ABA_Online_Stunden,
+-- Dauer in minutes) that begin from @IN_VonDatum to @IN_BisDatum, of the fitter @IN_Monteur (an
+-- employee address, Gruppe 4; -1 all), with the order's site and work texts.
+CREATE PROCEDURE [dbo].[Regie_OnlineStunden] @IN_VonDatum datetime, @IN_BisDatum datetime, @IN_Monteur int
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT s.KopfNummer AS Vorgang, m.Name1 AS MonteurName, s.Von, s.Bis, s.Dauer, s.Dauer / 60.0 AS Dauer_Stunden, s.Bemerkung,
+        k.ArbeitsauftragBemerkung AS AuszuführendeArbeiten, k.DurchgeführteArbeiten, k.B_KundenNummer, k.B_Suchname, k.B_Strasse, k.B_Ort,
+        m.eMail AS MitarbeiterEmail, s.Kostenstelle, s.Monteur, s.LfdNr_Termin
+    FROM KT_ABA_Online_Stunden s LEFT JOIN KleinteilKopf k ON k.Nummer = s.KopfNummer
+        LEFT JOIN Adressen m ON m.Nummer = s.Monteur AND m.Gruppe = 4
+    WHERE s.Von >= @IN_VonDatum AND s.Von < DATEADD(day, 1, @IN_BisDatum) AND (@IN_Monteur = -1 OR s.Monteur = @IN_Monteur)
+    ORDER BY m.Name1, s.Von
+END
+GO
+-- 014_QuateroKundendienstAllgemein (KDAustauschJsonProvider): the customers of the service export of
+-- each workstation (RechnerId) with their installations (KD_Baum: address > installation (type 2) >
+-- measurement node (type 3)); an address without installation stands in it once, with no AnlageID.
+-- AdrSelectExportAuswahl fills it; the export's later steps read it.
+IF OBJECT_ID(N'dbo.KD_Temp_Export') IS NULL
+CREATE TABLE [dbo].[KD_Temp_Export] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] NVARCHAR(128) NOT NULL, [AdrNummer] INT NOT NULL,
+    [AnlageID] INT NULL, [AnlageMakroID] INT NULL, [AnlageBezeichnung] NVARCHAR(50) NULL, [MesswerteBaumID] INT NULL)
+GO
+-- AdrSelectExportAuswahl (KDAustauschJsonProvider.GetFilteredAdressenAuswahl): fills KD_Temp_Export of
+-- @RechnerId anew with the customers (Gruppe 1) whose sub-group is not switched off (AdrGruppe.Aktiv)
+-- and returns four result sets: 0 the addresses with sub-group, user fields, credit rating and the
+-- address above them in the service tree (its node's parent), 1 their contacts (Telefon), 2 the
+-- addresses below them in the tree, 3 their installations. *Exportieren: the linked address is a
+-- customer of the export itself.
+CREATE PROCEDURE [dbo].[AdrSelectExportAuswahl] @RechnerId nvarchar(128)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM KD_Temp_Export WHERE RechnerId = @RechnerId
+    CREATE TABLE #Adr (Nummer int)
+    INSERT INTO #Adr (Nummer) SELECT a.Nummer FROM Adressen a LEFT JOIN AdrGruppe g ON g.Nummer = a.UnterGruppe
+        WHERE a.Gruppe = 1 AND ISNULL(g.Aktiv, 1) = 1
+    INSERT INTO KD_Temp_Export (RechnerId, AdrNummer, AnlageID, AnlageMakroID, AnlageBezeichnung, MesswerteBaumID)
+    SELECT @RechnerId, ba.ObjektID, an.AnlageID, an.MakroID, an.Bezeichnung, (SELECT MIN(m.BaumID) FROM KD_Baum m WHERE m.ParentID = bi.BaumID AND m.Typ = 3)
+    FROM KD_Baum ba INNER JOIN #Adr x ON x.Nummer = ba.ObjektID
+        INNER JOIN KD_Baum bi ON bi.ParentID = ba.BaumID AND bi.Typ = 2 INNER JOIN KD_Anlagen an ON an.AnlageID = bi.ObjektID
+    WHERE ba.Typ = 1
+    INSERT INTO KD_Temp_Export (RechnerId, AdrNummer) SELECT @RechnerId, x.Nummer FROM #Adr x
+        WHERE NOT EXISTS (SELECT ID FROM KD_Temp_Export t WHERE t.RechnerId = @RechnerId AND t.AdrNummer = x.Nummer)
+    CREATE TABLE #Link (ParentNummer int, ChildNummer int)
+    INSERT INTO #Link (ParentNummer, ChildNummer) SELECT DISTINCT p.ObjektID, c.ObjektID FROM KD_Baum c INNER JOIN KD_Baum p ON p.BaumID = c.ParentID
+        WHERE c.Typ = 1 AND p.Typ = 1
+    SELECT a.Nummer, a.SuchName, a.Anrede, a.Name1, a.Name2, a.Name3, a.[zuHänden], a.[Straße], a.Land, a.PLZ, a.Ort, a.Telefon, a.Handy, a.eMail,
+        a.VertretenDurch, CAST(a.Bemerkung AS nvarchar(max)) AS InterneBemerkung, CAST(a.SonderBemerkung AS nvarchar(max)) AS ExterneBemerkung, a.Meldung,
+        a.UnterGruppe, g.Gruppe AS UnterGruppeBez, u.Userdef1, u.Userdef2, u.Userdef3, u.Userdef4, u.Userdef5, u.Userdef6, u.Userdef7, u.Userdef8,
+        u.Userdef9, u.Userdef10, u.Userdef11, u.Userdef12, b.Stufe AS BonitätStufe, b.Ampelfarbe AS BonitätAmpelfarbe, b.Bezeichnung AS BonitätBezeichnung,
+        p.Nummer AS ParentNummer, p.SuchName AS ParentSuchName, p.Name1 AS ParentName1, p.Ort AS ParentOrt, p.UnterGruppe AS ParentUnterGruppe,
+        pg.Gruppe AS ParentUnterGruppeBez, CAST(CASE WHEN EXISTS (SELECT Nummer FROM #Adr WHERE Nummer = p.Nummer) THEN 1 ELSE 0 END AS bit) AS ParentUnterGruppeExportieren
+    FROM #Adr x INNER JOIN Adressen a ON a.Gruppe = 1 AND a.Nummer = x.Nummer
+        LEFT JOIN AdrGruppe g ON g.Nummer = a.UnterGruppe LEFT JOIN AdressenUserdef u ON u.AdrGruppe = 1 AND u.AdrNummer = a.Nummer
+        LEFT JOIN Bonitätsgruppen b ON b.Stufe = a.[Bonität]
+        LEFT JOIN Adressen p ON p.Gruppe = 1 AND p.Nummer = (SELECT MIN(l.ParentNummer) FROM #Link l WHERE l.ChildNummer = a.Nummer)
+        LEFT JOIN AdrGruppe pg ON pg.Nummer = p.UnterGruppe
+    ORDER BY a.Nummer
+    SELECT t.AdrNummer AS Nummer, t.ZeilenNr AS KontaktZeilenNr, t.Typ AS KontaktTyp, t.Bezeichnung AS KontaktBezeichnung, t.Telefon AS KontaktWert
+    FROM Telefon t INNER JOIN #Adr x ON x.Nummer = t.AdrNummer WHERE t.AdrGruppe = 1 ORDER BY t.AdrNummer, t.ZeilenNr
+    SELECT l.ParentNummer AS Nummer, c.Nummer AS ChildNummer, c.SuchName AS ChildSuchName, c.Name1 AS ChildName1, c.Ort AS ChildOrt,
+        c.UnterGruppe AS ChildUnterGruppe, cg.Gruppe AS ChildUnterGruppeBez,
+        CAST(CASE WHEN EXISTS (SELECT Nummer FROM #Adr WHERE Nummer = c.Nummer) THEN 1 ELSE 0 END AS bit) AS ChildUnterGruppeExportieren
+    FROM #Link l INNER JOIN Adressen c ON c.Gruppe = 1 AND c.Nummer = l.ChildNummer LEFT JOIN AdrGruppe cg ON cg.Nummer = c.UnterGruppe
+    ORDER BY l.ParentNummer, c.Nummer
+    SELECT AdrNummer AS Nummer, AnlageID, AnlageMakroID, AnlageBezeichnung FROM KD_Temp_Export
+    WHERE RechnerId = @RechnerId AND AnlageID IS NOT NULL ORDER BY AdrNummer, AnlageID
+    DROP TABLE #Link
+    DROP TABLE #Adr
+END
+GO
+
+-- 002 time recording: the values of a slot of a week model or day deviation (cost centre, wage type, factor),
+-- as ZeitErfArbeitszeiten writes them and getZFWerte reads them.
+IF OBJECT_ID(N'dbo.ZeitErf_ZeitenWerte') IS NULL CREATE TABLE ZeitErf_ZeitenWerte (
+    ZeitenWerteID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Kst varchar(50) NULL, Lohnart int NULL, Multi float NULL)
+GO
+-- 059 mobile time recording: the groups of fitters (frmMain, frmAddGruppe) and their members.
+IF OBJECT_ID(N'dbo.MZeitGruppe') IS NULL CREATE TABLE MZeitGruppe (Nr int NOT NULL PRIMARY KEY, Name nvarchar(100) NULL)
+GO
+IF OBJECT_ID(N'dbo.MZeitMonteur') IS NULL CREATE TABLE MZeitMonteur (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, MZGruppe int NOT NULL, MonteurNr int NOT NULL)
+GO
+-- GetSollAZ (002 ZeitErfSollIstClass): one row per day of the month of @Datum with the employee's planned hours and
+-- what he booked: on a holiday that is not paid none (the fixed holidays come only then), on a regional holiday
+-- switched on its hours, else his deviation of the day, else the slot of category 1 of his week model (an interval
+-- of calendar weeks replaces his model); IstAZ all hours booked, NormalStd those of no overtime category, and
+-- whether he was sick or on leave that day. The month runs to its own end (@DaysOfMonth counts from the day given).
+CREATE PROCEDURE [dbo].[GetSollAZ] @AdrNr int, @AdrGr int = 4, @Datum datetime, @DaysOfMonth int = NULL,
+    @Neujahr datetime = NULL, @Karfreitag datetime = NULL, @Ostermontag datetime = NULL, @Maifeiertag datetime = NULL, @ChristiHimmelfahrt datetime = NULL, @Pfingstmontag datetime = NULL, @TagdDtEinheit datetime = NULL, @1Weihnachtstag datetime = NULL, @2Weihnachtstag datetime = NULL,
+    @HlDreiKoenigeIsFeiertag bit = 0, @HlDreiKoenige datetime = NULL, @HlDreiKoenigeStunden float = 0, @RosenmontagIsFeiertag bit = 0, @Rosenmontag datetime = NULL, @RosenmontagStunden float = 0, @FaschingsdienstagIsFeiertag bit = 0, @Faschingsdienstag datetime = NULL, @FaschingsdienstagStunden float = 0, @FronleichnamIsFeiertag bit = 0, @Fronleichnam datetime = NULL, @FronleichnamStunden float = 0, @MariaHimmelfahrtIsFeiertag bit = 0, @MariaHimmelfahrt datetime = NULL, @MariaHimmelfahrtStunden float = 0, @WeltkindertagIsFeiertag bit = 0, @Weltkindertag datetime = NULL, @WeltkindertagStunden float = 0, @ReformationstagIsFeiertag bit = 0, @Reformationstag datetime = NULL, @ReformationstagStunden float = 0, @AllerheiligenIsFeiertag bit = 0, @Allerheiligen datetime = NULL, @AllerheiligenStunden float = 0, @BußUndBettagIsFeiertag bit = 0, @BußUndBettag datetime = NULL, @BußUndBettagStunden float = 0, @HeiligabendIsFeiertag bit = 0, @Heiligabend datetime = NULL, @HeiligabendStunden float = 0, @SylvesterIsFeiertag bit = 0, @Sylvester datetime = NULL, @SylvesterStunden float = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    CREATE TABLE #ZFFeiertage (Datum datetime, Stunden float)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Neujahr)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Karfreitag)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Ostermontag)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Maifeiertag)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @ChristiHimmelfahrt)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Pfingstmontag)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @TagdDtEinheit)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @1Weihnachtstag)), 0)
+    INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @2Weihnachtstag)), 0)
+    IF @HlDreiKoenigeIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @HlDreiKoenige)), @HlDreiKoenigeStunden)
+    IF @RosenmontagIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Rosenmontag)), @RosenmontagStunden)
+    IF @FaschingsdienstagIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Faschingsdienstag)), @FaschingsdienstagStunden)
+    IF @FronleichnamIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Fronleichnam)), @FronleichnamStunden)
+    IF @MariaHimmelfahrtIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @MariaHimmelfahrt)), @MariaHimmelfahrtStunden)
+    IF @WeltkindertagIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Weltkindertag)), @WeltkindertagStunden)
+    IF @ReformationstagIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Reformationstag)), @ReformationstagStunden)
+    IF @AllerheiligenIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Allerheiligen)), @AllerheiligenStunden)
+    IF @BußUndBettagIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @BußUndBettag)), @BußUndBettagStunden)
+    IF @HeiligabendIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Heiligabend)), @HeiligabendStunden)
+    IF @SylvesterIsFeiertag = 1 INSERT INTO #ZFFeiertage VALUES (CONVERT(datetime, CONVERT(date, @Sylvester)), @SylvesterStunden)
+    CREATE TABLE #ZFSollIst (Datum datetime, SollAZ float, IstAZ float, NormalStd float, Krank bit, Urlaub bit)
+    DECLARE @Tag datetime = DATEADD(day, 1 - DAY(@Datum), CONVERT(datetime, CONVERT(date, @Datum)))
+    DECLARE @Ende datetime = DATEADD(month, 1, @Tag), @Modell int = 0, @Woche int, @Soll float
+    SELECT @Modell = ModellID FROM ZF_Personal_SollArbeitszeiten WHERE AdrGruppe = @AdrGr AND AdrNummer = @AdrNr
+    WHILE @Tag < @Ende
+    BEGIN
+        SET @Soll = NULL
+        SELECT @Soll = Stunden FROM #ZFFeiertage WHERE Datum = @Tag
+        IF @Soll IS NULL AND EXISTS (SELECT TagesAbweichungID FROM ZeitErf_TagesAbweichung WHERE ObjID = @AdrNr AND Datum >= @Tag AND Datum < DATEADD(day, 1, @Tag))
+            SELECT @Soll = SUM(DATEDIFF(minute, Beginn, Ende) / 60.0 - ISNULL(Pause, 0)) FROM ZeitErf_TagesAbweichung
+            WHERE ObjID = @AdrNr AND Datum >= @Tag AND Datum < DATEADD(day, 1, @Tag) AND KategorieID = 1
+        ELSE IF @Soll IS NULL
+        BEGIN
+            SET @Woche = @Modell
+            SELECT @Woche = WochenModellID FROM ZeitErf_WochenModellIntervall WHERE ObjID = @AdrNr AND (Jaehrlich = 1 OR Jahr = YEAR(@Tag))
+                AND VonKW <= DATEPART(iso_week, @Tag) AND BisKW >= DATEPART(iso_week, @Tag)
+            SELECT @Soll = SUM(DATEDIFF(minute, Beginn, Ende) / 60.0 - ISNULL(Pause, 0)) FROM ZeitErf_WochenModell
+            WHERE WochenID = @Woche AND Wochentag = DATEDIFF(day, '19000101', @Tag) % 7 + 1 AND KategorieID = 1 AND ISNULL(Aktiviert, 1) = 1
+        END
+        INSERT INTO #ZFSollIst SELECT @Tag, ISNULL(@Soll, 0), ISNULL(SUM(Menge), 0), ISNULL(SUM(CASE WHEN ISNULL(ÜKat, 0) = 0 THEN Menge ELSE 0 END), 0),
+            CAST(ISNULL(MAX(CAST(Krank AS int)), 0) AS bit), CAST(ISNULL(MAX(CAST(Urlaub AS int)), 0) AS bit)
+        FROM ZF_Personal_Zeiten WHERE AdrGruppe = @AdrGr AND AdrNummer = @AdrNr AND BuchungsDatum >= @Tag AND BuchungsDatum < DATEADD(day, 1, @Tag)
+        SET @Tag = DATEADD(day, 1, @Tag)
+    END
+    SELECT Datum, SollAZ, IstAZ, NormalStd, Krank, Urlaub FROM #ZFSollIst ORDER BY Datum
+    DROP TABLE #ZFSollIst
+    DROP TABLE #ZFFeiertage
+END
+GO
+-- ZeitErf_MobilUestdEintragen (002 MobileZeiten, "Überstunden eintragen"): gives each received mobile time the
+-- overtime category of the slot its start falls in (category 1 is normal time, 2 is Ü1 ...) and that slot's
+-- factor: the slots of the employee's deviation of the day, else of his week model (or the model of an interval
+-- of calendar weeks). A time outside every slot keeps its values.
+CREATE PROCEDURE [dbo].[ZeitErf_MobilUestdEintragen]
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @ID int = -1, @Neu int, @MA int, @Tag datetime, @Von varchar(5), @Modell int, @Kat int, @ZW int
+    WHILE 1 = 1
+    BEGIN
+        SET @Neu = NULL
+        SELECT @Neu = MIN(ID) FROM ZeitErf_TOMTOMBuchungen WHERE ID > @ID AND ZeitVon IS NOT NULL
+        IF @Neu IS NULL BREAK
+        SET @ID = @Neu
+        SELECT @MA = MonteurNr, @Tag = CONVERT(datetime, CONVERT(date, Datum)), @Von = CONVERT(varchar(5), ZeitVon, 108) FROM ZeitErf_TOMTOMBuchungen WHERE ID = @ID
+        SET @Kat = NULL
+        SET @ZW = NULL
+        IF EXISTS (SELECT TagesAbweichungID FROM ZeitErf_TagesAbweichung WHERE ObjID = @MA AND Datum >= @Tag AND Datum < DATEADD(day, 1, @Tag))
+            SELECT TOP 1 @Kat = KategorieID, @ZW = ZeitenWerteID FROM ZeitErf_TagesAbweichung
+            WHERE ObjID = @MA AND Datum >= @Tag AND Datum < DATEADD(day, 1, @Tag) AND CONVERT(varchar(5), Beginn, 108) <= @Von
+                AND (CONVERT(varchar(5), Ende, 108) > @Von OR CONVERT(varchar(5), Ende, 108) = '00:00') ORDER BY Beginn DESC
+        ELSE
+        BEGIN
+            SET @Modell = 0
+            SELECT @Modell = ModellID FROM ZF_Personal_SollArbeitszeiten WHERE AdrGruppe = 4 AND AdrNummer = @MA
+            SELECT @Modell = WochenModellID FROM ZeitErf_WochenModellIntervall WHERE ObjID = @MA AND (Jaehrlich = 1 OR Jahr = YEAR(@Tag))
+                AND VonKW <= DATEPART(iso_week, @Tag) AND BisKW >= DATEPART(iso_week, @Tag)
+            SELECT TOP 1 @Kat = KategorieID, @ZW = ZeitenWerteID FROM ZeitErf_WochenModell
+            WHERE WochenID = @Modell AND Wochentag = DATEDIFF(day, '19000101', @Tag) % 7 + 1 AND ISNULL(Aktiviert, 1) = 1
+                AND CONVERT(varchar(5), Beginn, 108) <= @Von AND (CONVERT(varchar(5), Ende, 108) > @Von OR CONVERT(varchar(5), Ende, 108) = '00:00')
+            ORDER BY Beginn DESC
+        END
+        IF @Kat IS NOT NULL
+            UPDATE ZeitErf_TOMTOMBuchungen SET Typ = @Kat - 1, Multi = ISNULL((SELECT W.Multi FROM ZeitErf_ZeitenWerte W WHERE W.ZeitenWerteID = @ZW), Multi)
+            WHERE ID = @ID
+    END
+END
+GO
+-- CheckAZModell (039 Arbeitszeitmodell.CheckModell): the number of switched-on slots of week model @ModellID that give
+-- no working time (no begin or end, end not after begin, break as long as the time; an end of 00:00 is midnight);
+-- 0 means the model is sound.
+CREATE PROCEDURE [dbo].[CheckAZModell] @ModellID int
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT COUNT(WochenModellID) AS ReturnValue FROM ZeitErf_WochenModell
+    WHERE WochenID = @ModellID AND ISNULL(Aktiviert, 0) = 1 AND (Beginn IS NULL OR Ende IS NULL
+        OR (DATEDIFF(minute, Beginn, Ende) + CASE WHEN CONVERT(varchar(5), Ende, 108) = '00:00' THEN 1440 ELSE 0 END) / 60.0 - ISNULL(Pause, 0) <= 0)
+END
+GO
+-- MZeiterfMonteur (059 frmMain, frmHaupt: group 0): all fitters, the staff with a mobile number.
+CREATE PROCEDURE [dbo].[MZeiterfMonteur]
+AS
+BEGIN
+    SET NOCOUNT ON
+    SELECT Nummer, Name1, Name2, SuchName, Handy FROM Adressen WHERE Gruppe = 4 AND ISNULL(Handy, '') <> '' ORDER BY SuchName, Nummer
+END
+GO
+-- MZeitMonteurzuGruppe (059 frmMain, a fitter dropped on a group): fitter @MonteurNr joins group @MZGruppe once.
+CREATE PROCEDURE [dbo].[MZeitMonteurzuGruppe] @MZGruppe int, @MonteurNr int
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF NOT EXISTS (SELECT ID FROM MZeitMonteur WHERE MZGruppe = @MZGruppe AND MonteurNr = @MonteurNr)
+        INSERT INTO MZeitMonteur (MZGruppe, MonteurNr) VALUES (@MZGruppe, @MonteurNr)
+END
+GO
+-- TP_CheckProjektRessourcenBelegung (027 tpProjektObjektProvider): brings the bookings of a project's planner
+-- resource (pm_Objekte of kind @ObjektTypID for @ProjektNr/@ProjektArt) in line with its appointments: those
+-- with the project number (P) or linked to the order (V, pm_Termin_Regie_Verknüpfung) get it booked, the others lose it.
+CREATE PROCEDURE [dbo].[TP_CheckProjektRessourcenBelegung] @ProjektNr nvarchar(50), @ObjektTypID int, @ProjektArt nvarchar(1)
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @RessID int = NULL
+    SELECT @RessID = RessourceID FROM pm_Objekte WHERE TypID = @ObjektTypID AND ProjektNr = @ProjektNr AND ProjektArt = @ProjektArt
+    IF @RessID IS NULL RETURN
+    CREATE TABLE #TPProjektTermine (ProjektID int, LfdNr int)
+    IF @ProjektArt = 'V'
+        INSERT INTO #TPProjektTermine SELECT DISTINCT ProjektID, LfdNr FROM pm_Termin_Regie_Verknüpfung WHERE CAST(VorgangNr_Regie AS nvarchar(50)) = @ProjektNr
+    ELSE
+        INSERT INTO #TPProjektTermine SELECT ProjektID, LfdNr FROM pm_ProjektTeilaufgaben WHERE CAST(ProjektNr AS nvarchar(50)) = @ProjektNr
+    DELETE FROM pm_RessourcenBelegung WHERE RessourceID = @RessID AND NOT EXISTS (SELECT ProjektID FROM #TPProjektTermine t
+        WHERE t.ProjektID = pm_RessourcenBelegung.ProjektID AND t.LfdNr = pm_RessourcenBelegung.TeilaufgabeNr)
+    INSERT INTO pm_RessourcenBelegung (RessourceID, ProjektID, TeilaufgabeNr, RessDADID)
+    SELECT @RessID, t.ProjektID, t.LfdNr, -1 FROM #TPProjektTermine t WHERE NOT EXISTS (SELECT RessourceID FROM pm_RessourcenBelegung b
+        WHERE b.RessourceID = @RessID AND b.ProjektID = t.ProjektID AND b.TeilaufgabeNr = t.LfdNr)
+    DROP TABLE #TPProjektTermine
+END
+GO
+
+-- ArtikelEkBerechen: articles without any date count as changed since @IN_PreisAenderungDatum.
+ALTER PROCEDURE [dbo].[ArtikelEkBerechen] @IN_HKZ varchar(4) = '*', @IN_RabattGrp varchar(255) = '*', @IN_EkMulti float = -1,
+    @IN_PreisAenderungDatum datetime = '19800101'
+AS
+BEGIN
+    SET NOCOUNT ON
+    UPDATE Artikel SET EKMulti = CASE WHEN @IN_EkMulti >= 0 THEN @IN_EkMulti
+            ELSE 1 - ISNULL((SELECT r.Rabatt FROM RabattGruppen r WHERE r.HKZ = Artikel.HKZ AND r.Nummer = Artikel.RabattGr), 0) / 100 END
+    WHERE (@IN_HKZ = '*' OR HKZ = @IN_HKZ) AND (@IN_RabattGrp = '*' OR RabattGr = @IN_RabattGrp) AND ISNULL(EKFest, 0) = 0
+      AND ISNULL(PreisAenderungsDatum, ISNULL(AnlageDatum, @IN_PreisAenderungDatum)) >= @IN_PreisAenderungDatum
+    UPDATE Artikel SET EK = CASE WHEN ISNULL(Netto, 0) <> 0 THEN Netto ELSE ISNULL(NULLIF(Brutto, 0), ISNULL(Werks, 0)) * EKMulti END
+    WHERE (@IN_HKZ = '*' OR HKZ = @IN_HKZ) AND (@IN_RabattGrp = '*' OR RabattGr = @IN_RabattGrp) AND ISNULL(EKFest, 0) = 0
+      AND ISNULL(PreisAenderungsDatum, ISNULL(AnlageDatum, @IN_PreisAenderungDatum)) >= @IN_PreisAenderungDatum
+END
+GO
+-- Datanorm import (087 Datanorm, 004/099 screens): the files registered for loading, the archives
+-- found beside them, the loading speed per workstation, the faults a check finds, and the lines
+-- read from the files (Artikel_Datanorm_txt_Einlesen) until they are taken into the articles.
+IF OBJECT_ID(N'dbo.DatanormDateienEingespielt') IS NULL
+CREATE TABLE [dbo].[DatanormDateienEingespielt] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Datei] VARCHAR(MAX) NULL,
+    [Dateiname] VARCHAR(255) NULL, [Datum_Datei] DATETIME NULL, [Beschreibung] VARCHAR(MAX) NULL, [Datum_Eingelesen] DATETIME NULL,
+    [Einspielen] BIT NOT NULL DEFAULT (0), [Größe] BIGINT NULL, [Hkz] VARCHAR(4) NULL, [Lohnminuten] BIT NOT NULL DEFAULT (0),
+    [Datum_Verarbeitet] DATETIME NULL)
+GO
+IF OBJECT_ID(N'dbo.DatanormDateien_ZipExe') IS NULL
+CREATE TABLE [dbo].[DatanormDateien_ZipExe] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Datei] VARCHAR(MAX) NULL)
+GO
+IF OBJECT_ID(N'dbo.Artikel_Datanorm_ZeitTest') IS NULL
+CREATE TABLE [dbo].[Artikel_Datanorm_ZeitTest] ([RechnerID] VARCHAR(100) NOT NULL PRIMARY KEY, [Rechner] VARCHAR(255) NULL,
+    [Dateigröße] BIGINT NULL, [Zeit] INT NULL, [Durchschnittlich] FLOAT NULL, [Datum] DATETIME NULL)
+GO
+IF OBJECT_ID(N'dbo.DATANORM_Fehler') IS NULL
+CREATE TABLE [dbo].[DATANORM_Fehler] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Datei] VARCHAR(250) NULL, [Satz] NVARCHAR(MAX) NULL,
+    [Fehler] VARCHAR(255) NULL)
+GO
+IF OBJECT_ID(N'dbo.Artikel_Datanorm_Zeilen') IS NULL
+CREATE TABLE [dbo].[Artikel_Datanorm_Zeilen] ([Satz] NVARCHAR(MAX) NULL, [Datei] VARCHAR(250) NULL, [ZeilenNr] INT IDENTITY(1,1) NOT NULL PRIMARY KEY)
+GO
+-- The long texts of a dealer's articles (Datanorm T records): the lines of text number TextNummer
+-- (Artikel.LangTextSchluessel).
+IF OBJECT_ID(N'dbo.ArtikelTexte') IS NULL
+CREATE TABLE [dbo].[ArtikelTexte] ([HKZ] VARCHAR(4) NOT NULL, [TextNummer] VARCHAR(255) NOT NULL, [ZeilenNr] INT NOT NULL,
+    [Text] VARCHAR(MAX) NULL, PRIMARY KEY ([HKZ], [TextNummer], [ZeilenNr]))
+GO
+-- The size of the database stays open on the stand-in (a SQLite file has no fixed size): -1, which
+-- the import takes as enough room.
+CREATE PROCEDURE [dbo].[sqlUtil_GetFreeSpace] @Frei int OUTPUT
+AS
+BEGIN
+    SET @Frei = -1
+END
+GO
+-- An article's long text (TabellenManagen.ArtikelText): the lines of its text number
+-- (LangTextSchluessel) of its dealer, each ended by a line break, in pieces of 8000 characters.
+CREATE PROCEDURE [dbo].[Artikel_Text] @Nummer int, @HKZ varchar(4) = '', @BestellNr varchar(30) = '', @ErsterAufruf bit = 0,
+    @LangText1 varchar(8000) OUTPUT, @LangText2 varchar(8000) OUTPUT, @LangText3 varchar(8000) OUTPUT, @LangText4 varchar(8000) OUTPUT,
+    @LangText5 varchar(8000) OUTPUT
+AS
+BEGIN
+    SET NOCOUNT ON
+    DECLARE @H varchar(255), @Schluessel varchar(255), @Zeile int = -2147483648, @Text varchar(max) = ''
+    SELECT @H = HKZ, @Schluessel = LangTextSchluessel FROM Artikel
+    WHERE (ISNULL(@Nummer, 0) <> 0 AND Nummer = @Nummer) OR (ISNULL(@Nummer, 0) = 0 AND HKZ = @HKZ AND BestellNr = @BestellNr)
+    WHILE ISNULL(@Schluessel, '') <> ''
+    BEGIN
+        SET @Zeile = (SELECT MIN(ZeilenNr) FROM ArtikelTexte WHERE HKZ = @H AND TextNummer = @Schluessel AND ZeilenNr > @Zeile)
+        IF @Zeile IS NULL BREAK
+        SET @Text = @Text + ISNULL((SELECT [Text] FROM ArtikelTexte WHERE HKZ = @H AND TextNummer = @Schluessel AND ZeilenNr = @Zeile), '') + CHAR(13) + CHAR(10)
+    END
+    SELECT @LangText1 = SUBSTRING(@Text, 1, 8000), @LangText2 = SUBSTRING(@Text, 8001, 8000), @LangText3 = SUBSTRING(@Text, 16001, 8000),
+        @LangText4 = SUBSTRING(@Text, 24001, 8000), @LangText5 = SUBSTRING(@Text, 32001, 8000)
+END
+GO
+-- Reads a Datanorm file (the path as the server sees it) line by line into Artikel_Datanorm_Zeilen,
+-- emptied first with @VorherLöschen. With @CheckOnly the lines are only checked: the ones of no
+-- Datanorm record type go into DATANORM_Fehler, and the lines are dropped again.
+CREATE PROCEDURE [dbo].[Artikel_Datanorm_txt_Einlesen] @Dateiname varchar(250), @VorherLöschen bit = 0, @CheckOnly bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF @VorherLöschen = 1 AND @CheckOnly = 0 DELETE FROM Artikel_Datanorm_Zeilen
+    DECLARE @sql nvarchar(max) = N'BULK INSERT Artikel_Datanorm_Zeilen FROM ''' + REPLACE(@Dateiname, '''', '''''') + N''' WITH (FIELDTERMINATOR = ''\0'', CODEPAGE = ''1252'')'
+    EXEC (@sql)
+    UPDATE Artikel_Datanorm_Zeilen SET Datei = @Dateiname WHERE Datei IS NULL
+    DELETE FROM Artikel_Datanorm_Zeilen WHERE Datei = @Dateiname AND LTRIM(ISNULL(Satz, '')) = ''
+    IF @CheckOnly = 1
+    BEGIN
+        INSERT INTO DATANORM_Fehler (Datei, Satz, Fehler) SELECT Datei, Satz, 'Unbekannte Satzart' FROM Artikel_Datanorm_Zeilen
+        WHERE Datei = @Dateiname AND (SUBSTRING(Satz, 2, 1) <> ';' OR LEFT(Satz, 1) NOT IN ('V', 'K', 'A', 'B', 'P', 'T', 'R', 'D', 'E', 'Z', 'W', 'G', 'S'))
+        DELETE FROM Artikel_Datanorm_Zeilen WHERE Datei = @Dateiname
+    END
+END
+GO
+-- Takes the lines read (Artikel_Datanorm_txt_Einlesen) into the dealer's (@HKZ) articles, then
+-- empties them. Datanorm 4 records, fields split at ';': A the article (2 Vkz: L deletes into the
+-- recycle bin, articles in stock only with @LagerLöschen; N/A new or changed; 3 order no., 5/6
+-- short texts, 7 price kind 1 list price (Brutto) / 2 net price, 8 price unit 0-3 (1, 10, 100,
+-- 1000), 9 unit, 10 price in cents, 11 discount group, 12 product group, 13 long text key); B
+-- (4 matchcode, 5 alternative no., 6 catalogue page, 9 copper weight in 1/100, 10 EAN, 14 packing
+-- quantity); P prices (from field 3 up to three groups: order no., price kind, price in cents); T
+-- long text lines (3 text no., 5/8 line no., 7/10 text) into ArtikelTexte; R discount groups (3
+-- group, 4 kind, 5 discount in 1/100 %, 6 name). An existing article keeps its short texts unless
+-- @MitKurzText and its matchcode unless @MitMatchcode; with @GesperrteNichtÄndern an article with
+-- a fixed purchase price keeps its prices; with @MitPreisabweichung a price that moves by more than
+-- @ProzAbweichung percent stays and goes into DATANORM_Fehler. Nothing is taken without
+-- @SätzeÜbernehmen.
+CREATE PROCEDURE [dbo].[Artikel_Datanorm_Übernehmen] @HKZ varchar(4), @ProzAbweichung float = 0, @SätzeÜbernehmen bit = 1,
+    @MitPreisabweichung bit = 0, @SätzeFüllen bit = 1, @MitMatchcode bit = 0, @MitKurzText bit = 0, @GesperrteNichtÄndern bit = 0,
+    @LagerLöschen bit = 0, @RechnerName varchar(100) = '', @MitHistorie bit = 0, @LohnminutenFaktor bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF @SätzeÜbernehmen = 0 RETURN
+    DECLARE @Nr int = 0, @Jetzt datetime = GETDATE()
+    CREATE TABLE #DnRest (ZeilenNr int NOT NULL, Art varchar(1) NULL, Rest nvarchar(max) NULL)
+    CREATE TABLE #DnFeld (ZeilenNr int NOT NULL, Nr int NOT NULL, Wert nvarchar(max) NULL)
+    INSERT INTO #DnRest (ZeilenNr, Art, Rest) SELECT ZeilenNr, LEFT(Satz, 1), Satz + ';' FROM Artikel_Datanorm_Zeilen WHERE LEFT(Satz, 1) IN ('A', 'B', 'P', 'T', 'R')
+    WHILE EXISTS (SELECT 1 FROM #DnRest WHERE CHARINDEX(';', Rest) > 0)
+    BEGIN
+        SET @Nr = @Nr + 1
+        INSERT INTO #DnFeld (ZeilenNr, Nr, Wert) SELECT ZeilenNr, @Nr, LTRIM(RTRIM(LEFT(Rest, CHARINDEX(';', Rest) - 1))) FROM #DnRest WHERE CHARINDEX(';', Rest) > 0
+        UPDATE #DnRest SET Rest = SUBSTRING(Rest, CHARINDEX(';', Rest) + 1, LEN(Rest) + 1) WHERE CHARINDEX(';', Rest) > 0
+    END
+    CREATE TABLE #DnArt (ZeilenNr int, Vkz varchar(1), BestellNr varchar(255), Text1 varchar(255), Text2 varchar(255), PreisKz varchar(1),
+        PreisPer int, ME varchar(255), Preis float, RabattGr varchar(255), WG varchar(255), LangText varchar(255))
+    INSERT INTO #DnArt SELECT r.ZeilenNr,
+        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 2), (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 3),
+        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 5), (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 6),
+        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 7),
+        CASE (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 8) WHEN '1' THEN 10 WHEN '2' THEN 100 WHEN '3' THEN 1000 ELSE 1 END,
+        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 9),
+        CAST(NULLIF((SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 10), '') AS float) / 100,
+        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 11), (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 12),
+        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 13)
+    FROM #DnRest r WHERE r.Art = 'A'
+    -- P records: up to three prices a line, each as if it were an A record's price.
+    SET @Nr = 0
+    WHILE @Nr < 3
+    BEGIN
+        INSERT INTO #DnArt (ZeilenNr, Vkz, BestellNr, PreisKz, Preis)
+        SELECT r.ZeilenNr, 'P', n.Wert, (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 4 + 8 * @Nr),
+            CAST(NULLIF((SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 5 + 8 * @Nr), '') AS float) / 100
+        FROM #DnRest r INNER JOIN #DnFeld n ON n.ZeilenNr = r.ZeilenNr AND n.Nr = 3 + 8 * @Nr
+        WHERE r.Art = 'P' AND ISNULL(n.Wert, '') <> ''
+        SET @Nr = @Nr + 1
+    END
+    DELETE FROM #DnArt WHERE ISNULL(BestellNr, '') = ''
+
+    -- Deletions (into the recycle bin).
+    UPDATE Artikel SET Gelöscht = 1, LöschDatum = @Jetzt
+    WHERE HKZ = @HKZ AND BestellNr IN (SELECT BestellNr FROM #DnArt WHERE Vkz = 'L') AND ISNULL(Gelöscht, 0) = 0
+      AND (@LagerLöschen = 1 OR NOT EXISTS (SELECT 1 FROM LagerKopf k WHERE k.ArtikelIdent = Artikel.Nummer AND ISNULL(k.Lagerbestand, 0) <> 0))
+    IF @LagerLöschen = 1
+        UPDATE LagerKopf SET Gelöscht = 1, LöschDatum = @Jetzt WHERE ISNULL(Gelöscht, 0) = 0
+          AND ArtikelIdent IN (SELECT Nummer FROM Artikel WHERE HKZ = @HKZ AND BestellNr IN (SELECT BestellNr FROM #DnArt WHERE Vkz = 'L'))
+    -- New articles.
+    INSERT INTO Artikel (HKZ, BestellNr, Text1, Text2, MatchCode, PreisPer, MengenEinheit, RabattGr, HauptWarenGruppe, LangTextSchluessel,
+        EKFest, VKListeFest, VKZuschlagFest, LohnMinutenManuell, Gelöscht, AnlageDatum)
+    SELECT @HKZ, d.BestellNr, d.Text1, d.Text2, UPPER(LEFT(ISNULL(d.Text1, ''), 15)), d.PreisPer, d.ME, d.RabattGr, d.WG, d.LangText, 0, 0, 0, 0, 0, @Jetzt
+    FROM #DnArt d WHERE d.Vkz IN ('N', 'A') AND d.ZeilenNr = (SELECT MAX(x.ZeilenNr) FROM #DnArt x WHERE x.BestellNr = d.BestellNr AND x.Vkz IN ('N', 'A'))
+      AND NOT EXISTS (SELECT 1 FROM Artikel a WHERE a.HKZ = @HKZ AND a.BestellNr = d.BestellNr)
+    -- Changed articles: what the A record carries.
+    UPDATE Artikel SET AenderungsDatum = @Jetzt, Gelöscht = 0, LöschDatum = NULL,
+        Text1 = CASE WHEN @MitKurzText = 1 OR AnlageDatum = @Jetzt THEN d.Text1 ELSE Artikel.Text1 END,
+        Text2 = CASE WHEN @MitKurzText = 1 OR AnlageDatum = @Jetzt THEN d.Text2 ELSE Artikel.Text2 END,
+        MatchCode = CASE WHEN @MitMatchcode = 1 THEN UPPER(LEFT(ISNULL(d.Text1, ''), 15)) ELSE Artikel.MatchCode END,
+        PreisPer = d.PreisPer, MengenEinheit = d.ME, RabattGr = d.RabattGr, HauptWarenGruppe = d.WG, LangTextSchluessel = d.LangText
+    FROM #DnArt d WHERE d.Vkz IN ('N', 'A') AND Artikel.HKZ = @HKZ AND Artikel.BestellNr = d.BestellNr
+    -- Prices of A and P records, the last one of an article counts.
+    CREATE TABLE #DnPreis (BestellNr varchar(255), PreisKz varchar(1), Preis float)
+    INSERT INTO #DnPreis SELECT d.BestellNr, d.PreisKz, d.Preis FROM #DnArt d
+    WHERE d.Vkz <> 'L' AND d.Preis IS NOT NULL AND d.ZeilenNr = (SELECT MAX(x.ZeilenNr) FROM #DnArt x WHERE x.BestellNr = d.BestellNr AND x.Vkz <> 'L' AND x.Preis IS NOT NULL)
+    IF @MitPreisabweichung = 1
+    BEGIN
+        INSERT INTO DATANORM_Fehler (Datei, Satz, Fehler)
+        SELECT @HKZ, a.BestellNr, 'Preisabweichung über ' + CAST(@ProzAbweichung AS varchar(20)) + ' %: ' + CAST(ISNULL(CASE WHEN p.PreisKz = '2' THEN a.Netto ELSE a.Brutto END, 0) AS varchar(30)) + ' -> ' + CAST(p.Preis AS varchar(30))
+        FROM Artikel a INNER JOIN #DnPreis p ON p.BestellNr = a.BestellNr
+        WHERE a.HKZ = @HKZ AND ISNULL(CASE WHEN p.PreisKz = '2' THEN a.Netto ELSE a.Brutto END, 0) <> 0
+          AND ABS(p.Preis - CASE WHEN p.PreisKz = '2' THEN a.Netto ELSE a.Brutto END) > ABS(CASE WHEN p.PreisKz = '2' THEN a.Netto ELSE a.Brutto END) * @ProzAbweichung / 100
+        DELETE FROM #DnPreis WHERE BestellNr IN (SELECT Satz FROM DATANORM_Fehler WHERE Datei = @HKZ AND Fehler LIKE 'Preisabweichung%')
+    END
+    IF @GesperrteNichtÄndern = 1
+        DELETE FROM #DnPreis WHERE BestellNr IN (SELECT BestellNr FROM Artikel WHERE HKZ = @HKZ AND ISNULL(EKFest, 0) = 1)
+    UPDATE Artikel SET PreisAenderungsDatum = @Jetzt, LetzterBrutto = Brutto, LetzterNetto = Netto,
+        Brutto = CASE WHEN p.PreisKz = '2' THEN Artikel.Brutto ELSE p.Preis END, Netto = CASE WHEN p.PreisKz = '2' THEN p.Preis ELSE Artikel.Netto END
+    FROM #DnPreis p WHERE Artikel.HKZ = @HKZ AND Artikel.BestellNr = p.BestellNr
+    -- B records.
+    UPDATE Artikel SET
+        MatchCode = CASE WHEN (@MitMatchcode = 1 OR AnlageDatum = @Jetzt) AND ISNULL((SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = b.ZeilenNr AND f.Nr = 4), '') <> ''
+            THEN (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = b.ZeilenNr AND f.Nr = 4) ELSE Artikel.MatchCode END,
+        AlternativeArtikelNr = (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = b.ZeilenNr AND f.Nr = 5),
+        KatalogSeite = (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = b.ZeilenNr AND f.Nr = 6),
+        CU_Gewicht = CAST(NULLIF((SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = b.ZeilenNr AND f.Nr = 9), '') AS float) / 100,
+        EuroArtikelNr = (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = b.ZeilenNr AND f.Nr = 10),
+        VerpackungsMenge = CAST(NULLIF((SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = b.ZeilenNr AND f.Nr = 14), '') AS int)
+    FROM #DnRest b INNER JOIN #DnFeld n ON n.ZeilenNr = b.ZeilenNr AND n.Nr = 3
+    WHERE b.Art = 'B' AND Artikel.HKZ = @HKZ AND Artikel.BestellNr = n.Wert
+    -- T records: the text numbers in the file replace their lines.
+    CREATE TABLE #DnText (TextNummer varchar(255), ZeilenNr int, [Text] varchar(max))
+    INSERT INTO #DnText SELECT n.Wert, CAST(z.Wert AS int), (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = t.ZeilenNr AND f.Nr = 7)
+    FROM #DnRest t INNER JOIN #DnFeld n ON n.ZeilenNr = t.ZeilenNr AND n.Nr = 3 INNER JOIN #DnFeld z ON z.ZeilenNr = t.ZeilenNr AND z.Nr = 5
+    WHERE t.Art = 'T' AND ISNULL(z.Wert, '') <> ''
+    INSERT INTO #DnText SELECT n.Wert, CAST(z.Wert AS int), (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = t.ZeilenNr AND f.Nr = 10)
+    FROM #DnRest t INNER JOIN #DnFeld n ON n.ZeilenNr = t.ZeilenNr AND n.Nr = 3 INNER JOIN #DnFeld z ON z.ZeilenNr = t.ZeilenNr AND z.Nr = 8
+    WHERE t.Art = 'T' AND ISNULL(z.Wert, '') <> ''
+    DELETE FROM ArtikelTexte WHERE HKZ = @HKZ AND TextNummer IN (SELECT TextNummer FROM #DnText)
+    INSERT INTO ArtikelTexte (HKZ, TextNummer, ZeilenNr, [Text]) SELECT @HKZ, TextNummer, ZeilenNr, MAX([Text]) FROM #DnText GROUP BY TextNummer, ZeilenNr
+    -- R records: the discount groups.
+    CREATE TABLE #DnRabatt (Nummer varchar(255), RabattKz varchar(10), Rabatt float, Bezeichnung varchar(255))
+    INSERT INTO #DnRabatt SELECT n.Wert, (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 4),
+        CAST(NULLIF((SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 5), '') AS float) / 100,
+        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 6)
+    FROM #DnRest r INNER JOIN #DnFeld n ON n.ZeilenNr = r.ZeilenNr AND n.Nr = 3 WHERE r.Art = 'R' AND ISNULL(n.Wert, '') <> ''
+    UPDATE RabattGruppen SET RabattKz = d.RabattKz, Rabatt = d.Rabatt, Bezeichnung = ISNULL(d.Bezeichnung, RabattGruppen.Bezeichnung)
+    FROM #DnRabatt d WHERE RabattGruppen.HKZ = @HKZ AND RabattGruppen.Nummer = d.Nummer
+    INSERT INTO RabattGruppen (HKZ, Nummer, Bezeichnung, RabattKz, Rabatt)
+    SELECT @HKZ, d.Nummer, d.Bezeichnung, d.RabattKz, d.Rabatt FROM #DnRabatt d
+    WHERE NOT EXISTS (SELECT 1 FROM RabattGruppen g WHERE g.HKZ = @HKZ AND g.Nummer = d.Nummer)
+    DELETE FROM Artikel_Datanorm_Zeilen
+    DROP TABLE #DnRabatt
+    DROP TABLE #DnText
+    DROP TABLE #DnPreis
+    DROP TABLE #DnArt
+    DROP TABLE #DnFeld
+    DROP TABLE #DnRest
+END
+GO
+-- After a Datanorm import: the purchase prices of the dealer's articles (ArtikelEkBerechen).
+CREATE PROCEDURE [dbo].[Artikel_Datanorm_EkBerechnungNachEinlesen] @HKZ varchar(4)
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC ArtikelEkBerechen @HKZ, '*', -1, '19800101'
+END
+GO
+
+-- Artikel_Datanorm_Übernehmen in the forms the stand-in runs (no UPDATE ... FROM without its table).
+ALTER PROCEDURE [dbo].[Artikel_Datanorm_Übernehmen] @HKZ varchar(4), @ProzAbweichung float = 0, @SätzeÜbernehmen bit = 1,
+    @MitPreisabweichung bit = 0, @SätzeFüllen bit = 1, @MitMatchcode bit = 0, @MitKurzText bit = 0, @GesperrteNichtÄndern bit = 0,
+    @LagerLöschen bit = 0, @RechnerName varchar(100) = '', @MitHistorie bit = 0, @LohnminutenFaktor bit = 0
+AS
+BEGIN
+    SET NOCOUNT ON
+    IF @SätzeÜbernehmen = 0 RETURN
+    DECLARE @Nr int = 0, @Jetzt datetime = GETDATE()
+    CREATE TABLE #DnRest (ZeilenNr int NOT NULL, Art varchar(1) NULL, Rest nvarchar(max) NULL)
+    CREATE TABLE #DnFeld (ZeilenNr int NOT NULL, Nr int NOT NULL, Wert nvarchar(max) NULL)
+    INSERT INTO #DnRest (ZeilenNr, Art, Rest) SELECT ZeilenNr, LEFT(Satz, 1), Satz + ';' FROM Artikel_Datanorm_Zeilen WHERE LEFT(Satz, 1) IN ('A', 'B', 'P', 'T', 'R')
+    WHILE EXISTS (SELECT 1 FROM #DnRest WHERE CHARINDEX(';', Rest) > 0)
+    BEGIN
+        SET @Nr = @Nr + 1
+        INSERT INTO #DnFeld (ZeilenNr, Nr, Wert) SELECT ZeilenNr, @Nr, LTRIM(RTRIM(LEFT(Rest, CHARINDEX(';', Rest) - 1))) FROM #DnRest WHERE CHARINDEX(';', Rest) > 0
+        UPDATE #DnRest SET Rest = SUBSTRING(Rest, CHARINDEX(';', Rest) + 1, LEN(Rest) + 1) WHERE CHARINDEX(';', Rest) > 0
+    END
+    CREATE TABLE #DnArt (ZeilenNr int, Vkz varchar(1), BestellNr varchar(255), Text1 varchar(255), Text2 varchar(255), PreisKz varchar(1),
+        PreisPer int, ME varchar(255), Preis float, RabattGr varchar(255), WG varchar(255), LangText varchar(255))
+    INSERT INTO #DnArt SELECT r.ZeilenNr,
+        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 2), (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 3),
+        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 5), (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 6),
+        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 7),
+        CASE (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 8) WHEN '1' THEN 10 WHEN '2' THEN 100 WHEN '3' THEN 1000 ELSE 1 END,
+        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 9),
+        CAST(NULLIF((SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 10), '') AS float) / 100,
+        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 11), (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 12),
+        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 13)
+    FROM #DnRest r WHERE r.Art = 'A'
+    -- P records: up to three prices a line, each as if it were an A record's price.
+    SET @Nr = 0
+    WHILE @Nr < 3
+    BEGIN
+        INSERT INTO #DnArt (ZeilenNr, Vkz, BestellNr, PreisKz, Preis)
+        SELECT r.ZeilenNr, 'P', n.Wert, (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 4 + 9 * @Nr),
+            CAST(NULLIF((SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 5 + 9 * @Nr), '') AS float) / 100
+        FROM #DnRest r INNER JOIN #DnFeld n ON n.ZeilenNr = r.ZeilenNr AND n.Nr = 3 + 9 * @Nr
+        WHERE r.Art = 'P' AND ISNULL(n.Wert, '') <> ''
+        SET @Nr = @Nr + 1
+    END
+    DELETE FROM #DnArt WHERE ISNULL(BestellNr, '') = ''
+
+    -- Deletions (into the recycle bin).
+    UPDATE Artikel SET Gelöscht = 1, LöschDatum = @Jetzt
+    WHERE HKZ = @HKZ AND BestellNr IN (SELECT BestellNr FROM #DnArt WHERE Vkz = 'L') AND ISNULL(Gelöscht, 0) = 0
+      AND (@LagerLöschen = 1 OR NOT EXISTS (SELECT 1 FROM LagerKopf k WHERE k.ArtikelIdent = Artikel.Nummer AND ISNULL(k.Lagerbestand, 0) <> 0))
+    IF @LagerLöschen = 1
+        UPDATE LagerKopf SET Gelöscht = 1, LöschDatum = @Jetzt WHERE ISNULL(Gelöscht, 0) = 0
+          AND ArtikelIdent IN (SELECT Nummer FROM Artikel WHERE HKZ = @HKZ AND BestellNr IN (SELECT BestellNr FROM #DnArt WHERE Vkz = 'L'))
+    -- The last A record of each article; changed articles keep their short texts and matchcode
+    -- unless asked, new ones are made from it.
+    CREATE TABLE #DnA (BestellNr varchar(255), Text1 varchar(255), Text2 varchar(255), PreisPer int, ME varchar(255), RabattGr varchar(255),
+        WG varchar(255), LangText varchar(255), Neu bit)
+    INSERT INTO #DnA SELECT d.BestellNr, d.Text1, d.Text2, d.PreisPer, d.ME, d.RabattGr, d.WG, d.LangText,
+        CASE WHEN EXISTS (SELECT 1 FROM Artikel a WHERE a.HKZ = @HKZ AND a.BestellNr = d.BestellNr) THEN 0 ELSE 1 END
+    FROM #DnArt d WHERE d.Vkz IN ('N', 'A') AND d.ZeilenNr = (SELECT MAX(x.ZeilenNr) FROM #DnArt x WHERE x.BestellNr = d.BestellNr AND x.Vkz IN ('N', 'A'))
+    UPDATE Artikel SET AenderungsDatum = @Jetzt, Gelöscht = 0, LöschDatum = NULL,
+        Text1 = CASE WHEN @MitKurzText = 1 THEN (SELECT d.Text1 FROM #DnA d WHERE d.BestellNr = Artikel.BestellNr) ELSE Text1 END,
+        Text2 = CASE WHEN @MitKurzText = 1 THEN (SELECT d.Text2 FROM #DnA d WHERE d.BestellNr = Artikel.BestellNr) ELSE Text2 END,
+        MatchCode = CASE WHEN @MitMatchcode = 1 THEN (SELECT UPPER(LEFT(ISNULL(d.Text1, ''), 15)) FROM #DnA d WHERE d.BestellNr = Artikel.BestellNr) ELSE MatchCode END,
+        PreisPer = (SELECT d.PreisPer FROM #DnA d WHERE d.BestellNr = Artikel.BestellNr), MengenEinheit = (SELECT d.ME FROM #DnA d WHERE d.BestellNr = Artikel.BestellNr),
+        RabattGr = (SELECT d.RabattGr FROM #DnA d WHERE d.BestellNr = Artikel.BestellNr), HauptWarenGruppe = (SELECT d.WG FROM #DnA d WHERE d.BestellNr = Artikel.BestellNr),
+        LangTextSchluessel = (SELECT d.LangText FROM #DnA d WHERE d.BestellNr = Artikel.BestellNr)
+    WHERE HKZ = @HKZ AND BestellNr IN (SELECT BestellNr FROM #DnA)
+    INSERT INTO Artikel (HKZ, BestellNr, Text1, Text2, MatchCode, PreisPer, MengenEinheit, RabattGr, HauptWarenGruppe, LangTextSchluessel,
+        EKFest, VKListeFest, VKZuschlagFest, LohnMinutenManuell, Gelöscht, AnlageDatum)
+    SELECT @HKZ, d.BestellNr, d.Text1, d.Text2, UPPER(LEFT(ISNULL(d.Text1, ''), 15)), d.PreisPer, d.ME, d.RabattGr, d.WG, d.LangText, 0, 0, 0, 0, 0, @Jetzt
+    FROM #DnA d WHERE d.Neu = 1
+    -- Prices of A and P records, the last one of an article counts.
+    CREATE TABLE #DnPreis (BestellNr varchar(255), PreisKz varchar(1), Preis float)
+    INSERT INTO #DnPreis SELECT d.BestellNr, d.PreisKz, d.Preis FROM #DnArt d
+    WHERE d.Vkz <> 'L' AND d.Preis IS NOT NULL AND d.ZeilenNr = (SELECT MAX(x.ZeilenNr) FROM #DnArt x WHERE x.BestellNr = d.BestellNr AND x.Vkz <> 'L' AND x.Preis IS NOT NULL)
+    IF @MitPreisabweichung = 1
+    BEGIN
+        INSERT INTO DATANORM_Fehler (Datei, Satz, Fehler)
+        SELECT @HKZ, a.BestellNr, 'Preisabweichung über ' + CAST(@ProzAbweichung AS varchar(20)) + ' %: ' + CAST(ISNULL(CASE WHEN p.PreisKz = '2' THEN a.Netto ELSE a.Brutto END, 0) AS varchar(30)) + ' -> ' + CAST(p.Preis AS varchar(30))
+        FROM Artikel a INNER JOIN #DnPreis p ON p.BestellNr = a.BestellNr
+        WHERE a.HKZ = @HKZ AND ISNULL(CASE WHEN p.PreisKz = '2' THEN a.Netto ELSE a.Brutto END, 0) <> 0
+          AND ABS(p.Preis - CASE WHEN p.PreisKz = '2' THEN a.Netto ELSE a.Brutto END) > ABS(CASE WHEN p.PreisKz = '2' THEN a.Netto ELSE a.Brutto END) * @ProzAbweichung / 100
+        DELETE FROM #DnPreis WHERE BestellNr IN (SELECT Satz FROM DATANORM_Fehler WHERE Datei = @HKZ AND Fehler LIKE 'Preisabweichung%')
+    END
+    IF @GesperrteNichtÄndern = 1
+        DELETE FROM #DnPreis WHERE BestellNr IN (SELECT BestellNr FROM Artikel WHERE HKZ = @HKZ AND ISNULL(EKFest, 0) = 1)
+    UPDATE Artikel SET PreisAenderungsDatum = @Jetzt, LetzterBrutto = Brutto, LetzterNetto = Netto,
+        Brutto = CASE WHEN (SELECT MAX(p.PreisKz) FROM #DnPreis p WHERE p.BestellNr = Artikel.BestellNr) = '2' THEN Brutto ELSE (SELECT MAX(p.Preis) FROM #DnPreis p WHERE p.BestellNr = Artikel.BestellNr) END,
+        Netto = CASE WHEN (SELECT MAX(p.PreisKz) FROM #DnPreis p WHERE p.BestellNr = Artikel.BestellNr) = '2' THEN (SELECT MAX(p.Preis) FROM #DnPreis p WHERE p.BestellNr = Artikel.BestellNr) ELSE Netto END
+    WHERE HKZ = @HKZ AND BestellNr IN (SELECT BestellNr FROM #DnPreis)
+    -- B records: the matchcode of new articles, or with @MitMatchcode.
+    CREATE TABLE #DnB (BestellNr varchar(255), MatchCode varchar(255), AltNr varchar(255), Seite varchar(255), CU varchar(50), EAN varchar(255), VPE varchar(50))
+    INSERT INTO #DnB SELECT n.Wert, (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = b.ZeilenNr AND f.Nr = 4), (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = b.ZeilenNr AND f.Nr = 5),
+        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = b.ZeilenNr AND f.Nr = 6), (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = b.ZeilenNr AND f.Nr = 9),
+        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = b.ZeilenNr AND f.Nr = 10), (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = b.ZeilenNr AND f.Nr = 14)
+    FROM #DnRest b INNER JOIN #DnFeld n ON n.ZeilenNr = b.ZeilenNr AND n.Nr = 3 WHERE b.Art = 'B' AND ISNULL(n.Wert, '') <> ''
+    UPDATE Artikel SET
+        MatchCode = CASE WHEN (@MitMatchcode = 1 OR BestellNr IN (SELECT BestellNr FROM #DnA WHERE Neu = 1)) AND ISNULL((SELECT MAX(b.MatchCode) FROM #DnB b WHERE b.BestellNr = Artikel.BestellNr), '') <> ''
+            THEN (SELECT MAX(b.MatchCode) FROM #DnB b WHERE b.BestellNr = Artikel.BestellNr) ELSE MatchCode END,
+        AlternativeArtikelNr = (SELECT MAX(b.AltNr) FROM #DnB b WHERE b.BestellNr = Artikel.BestellNr),
+        KatalogSeite = (SELECT MAX(b.Seite) FROM #DnB b WHERE b.BestellNr = Artikel.BestellNr),
+        CU_Gewicht = CAST(NULLIF((SELECT MAX(b.CU) FROM #DnB b WHERE b.BestellNr = Artikel.BestellNr), '') AS float) / 100,
+        EuroArtikelNr = (SELECT MAX(b.EAN) FROM #DnB b WHERE b.BestellNr = Artikel.BestellNr),
+        VerpackungsMenge = CAST(NULLIF((SELECT MAX(b.VPE) FROM #DnB b WHERE b.BestellNr = Artikel.BestellNr), '') AS int)
+    WHERE HKZ = @HKZ AND BestellNr IN (SELECT BestellNr FROM #DnB)
+    -- T records: the text numbers in the file replace their lines.
+    CREATE TABLE #DnText (TextNummer varchar(255), ZeilenNr int, [Text] varchar(max))
+    INSERT INTO #DnText SELECT n.Wert, CAST(z.Wert AS int), (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = t.ZeilenNr AND f.Nr = 7)
+    FROM #DnRest t INNER JOIN #DnFeld n ON n.ZeilenNr = t.ZeilenNr AND n.Nr = 3 INNER JOIN #DnFeld z ON z.ZeilenNr = t.ZeilenNr AND z.Nr = 5
+    WHERE t.Art = 'T' AND ISNULL(z.Wert, '') <> ''
+    INSERT INTO #DnText SELECT n.Wert, CAST(z.Wert AS int), (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = t.ZeilenNr AND f.Nr = 10)
+    FROM #DnRest t INNER JOIN #DnFeld n ON n.ZeilenNr = t.ZeilenNr AND n.Nr = 3 INNER JOIN #DnFeld z ON z.ZeilenNr = t.ZeilenNr AND z.Nr = 8
+    WHERE t.Art = 'T' AND ISNULL(z.Wert, '') <> ''
+    DELETE FROM ArtikelTexte WHERE HKZ = @HKZ AND TextNummer IN (SELECT TextNummer FROM #DnText)
+    INSERT INTO ArtikelTexte (HKZ, TextNummer, ZeilenNr, [Text]) SELECT @HKZ, TextNummer, ZeilenNr, MAX([Text]) FROM #DnText GROUP BY TextNummer, ZeilenNr
+    -- R records: the discount groups.
+    CREATE TABLE #DnRabatt (Nummer varchar(255), RabattKz varchar(10), Rabatt float, Bezeichnung varchar(255))
+    INSERT INTO #DnRabatt SELECT n.Wert, (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 4),
+        CAST(NULLIF((SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 5), '') AS float) / 100,
+        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 6)
+    FROM #DnRest r INNER JOIN #DnFeld n ON n.ZeilenNr = r.ZeilenNr AND n.Nr = 3 WHERE r.Art = 'R' AND ISNULL(n.Wert, '') <> ''
+    UPDATE RabattGruppen SET RabattKz = (SELECT MAX(d.RabattKz) FROM #DnRabatt d WHERE d.Nummer = RabattGruppen.Nummer),
+        Rabatt = (SELECT MAX(d.Rabatt) FROM #DnRabatt d WHERE d.Nummer = RabattGruppen.Nummer),
+        Bezeichnung = ISNULL((SELECT MAX(d.Bezeichnung) FROM #DnRabatt d WHERE d.Nummer = RabattGruppen.Nummer), Bezeichnung)
+    WHERE HKZ = @HKZ AND Nummer IN (SELECT Nummer FROM #DnRabatt)
+    INSERT INTO RabattGruppen (HKZ, Nummer, Bezeichnung, RabattKz, Rabatt)
+    SELECT @HKZ, d.Nummer, d.Bezeichnung, d.RabattKz, d.Rabatt FROM #DnRabatt d
+    WHERE NOT EXISTS (SELECT 1 FROM RabattGruppen g WHERE g.HKZ = @HKZ AND g.Nummer = d.Nummer)
+    DELETE FROM Artikel_Datanorm_Zeilen
+    DROP TABLE #DnRabatt
+    DROP TABLE #DnB
+    DROP TABLE #DnA
+    DROP TABLE #DnText
+    DROP TABLE #DnPreis
+    DROP TABLE #DnArt
+    DROP TABLE #DnFeld
+    DROP TABLE #DnRest
+END
+GO

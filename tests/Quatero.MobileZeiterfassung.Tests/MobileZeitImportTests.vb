@@ -37,4 +37,28 @@ Public Class MobileZeitImportTests
         Assert.Equal(0, SqlConnect.DCount("ID", "MZeitImport", "HandyNr = '0170'"))
     End Sub
 
+    <Fact>
+    Public Sub EinMonteur_AufEineGruppeGezogen_StehtInDerenListe()
+        SqlConnect.RunSql("INSERT INTO Adressen (Nummer, Gruppe, SuchName, Handy) VALUES (811, 4, 'Kurz', '0171')")
+        SqlConnect.RunSql("INSERT INTO Adressen (Nummer, Gruppe, SuchName, Handy) VALUES (812, 4, 'Lang', '0172')")
+        SqlConnect.RunSql("INSERT INTO Adressen (Nummer, Gruppe, SuchName) VALUES (813, 4, 'Büro')")   ' no mobile, no fitter
+        SqlConnect.RunSql("INSERT INTO MZeitGruppe (Nr, Name) VALUES (0, 'Alle')")
+        SqlConnect.RunSql("INSERT INTO MZeitGruppe (Nr, Name) VALUES (5, 'Bau')")
+        Quatero.Basis.Vorgaben.VorgabeMainForm.BaumBilder = New ImageList   ' the program's tree pictures, handed in by its main window
+        Using Fenster As New frmMain
+            Fenster.Show()   ' the groups and, as group 0, all fitters
+            Dim Grid = Function(Name As String) CType(GetType(frmMain).GetProperty(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Fenster), DataGridView)
+            Dim Monteure = Function() Grid("GridMonteur").Rows.Cast(Of DataGridViewRow).Select(Function(r) CInt(r.Cells("Nummer").Value)).Where(Function(n) n > 810)
+            Assert.Equal({811, 812}, Monteure().OrderBy(Function(n) n))
+
+            Grid("GridGruppe").Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells("Nr").Value) = 5).Selected = True
+            For i = 1 To 2   ' dropped twice, he is in it once
+                GetType(frmMain).GetMethod("GridMonteur_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Fenster,
+                    {Nothing, New DragEventArgs(New DataObject(DataFormats.Text, "812"), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)})
+            Next
+            Assert.Equal({812}, Monteure())
+        End Using
+        Assert.Equal(1, SqlConnect.DCount("ID", "MZeitMonteur", "MZGruppe = 5"))
+    End Sub
+
 End Class

@@ -33,6 +33,32 @@ Public Class ProjektRegieSucheTests
         Assert.Equal({"R", "R-20"}, {Suche.GewählterVorgang_Art, Suche.GewählterVorgang_AuftragNr})
     End Sub
 
+    ''' <summary>
+    ''' The plain search (one thread) with the form's default date range "Eingrenzung": the customer's
+    ''' search name finds the one order of that customer.
+    ''' </summary>
+    <Fact>
+    Public Sub ThePlainSearchFindsAnOrderByItsCustomer()
+        SqlConnect.RunSql("INSERT INTO Auftrag (AuftragNr, Datum, PROBEZ) VALUES ('P-40', '2019-05-02', 'Dach')")
+        SqlConnect.RunSql("INSERT INTO Auftrag_Adr (Gruppe, AuftragNr, AuftragStatus, SonstKey, SuchName) VALUES (21, 'P-40', 0, '', 'MOSER')")
+        SqlConnect.RunSql("INSERT INTO Auftrag (AuftragNr, PROBEZ) VALUES ('P-41', 'Dach')")
+        SqlConnect.RunSql("INSERT INTO Auftrag_Adr (Gruppe, AuftragNr, AuftragStatus, SonstKey, SuchName) VALUES (21, 'P-41', 0, '', 'KERN')")
+        VorgabeInt.SaveVorgabewert("AUFTR_MultiThreadingSuche", 0)
+        Dim Suche As New evrovanProjektRegieSuche With {.ProgID = "T56"}
+        Assert.True(Suche.SucheStarten("moser", True, False))
+        Assert.Equal({"P", "P-40"}, {Suche.GewählterVorgang_Art, Suche.GewählterVorgang_AuftragNr})
+    End Sub
+
+    <Fact>
+    Public Sub TheRegieSearchFindsASmallOrderByItsSiteAndItsDescription()
+        SqlConnect.RunSql("INSERT INTO KleinteilKopf (Nummer, Art, Bezeichnung, Suchname, B_Suchname) VALUES ('R-40', 5, 'Therme warten', 'HAUSVERWALTUNG', 'BERGER')")
+        SqlConnect.RunSql("INSERT INTO KleinteilKopf (Nummer, Art, Bezeichnung, Suchname, B_Suchname) VALUES ('R-41', 5, 'Rohrbruch', 'HAUSVERWALTUNG', 'BERGER')")
+        Dim Suche As New evrovanProjektRegieSuche With {.ProgID = "T57"}
+        ' "berger" stands in the site of both orders, "therme" only in the description of R-40.
+        Assert.True(Suche.SucheStarten("berger therme", False, True))
+        Assert.Equal({"R", "R-40"}, {Suche.GewählterVorgang_Art, Suche.GewählterVorgang_AuftragNr})
+    End Sub
+
     <Fact>
     Public Sub TheSearchOnSeveralThreadsFindsAnOrderByWordsOfItsHeadAndOfItsCustomer()
         SqlConnect.RunSql("INSERT INTO Auftrag (AuftragNr, Datum, PROBEZ) VALUES ('P-30', '" & Date.Today.ToString("yyyy-MM-dd") & "', 'Bad Umbau')")

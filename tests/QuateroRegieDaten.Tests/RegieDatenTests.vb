@@ -63,6 +63,31 @@ Public Class RegieDatenTests
         Assert.Equal({100.0, 120.0}, {summe.GesamtMaterial, summe.GesamtLohn})
     End Sub
 
+    ''' <summary>
+    ''' The order list of the order tool (GetLokalSqlResult, as 097 fills its order grid): the temp list
+    ''' of this program instance is made anew from the recent work orders, and other kinds stay out.
+    ''' </summary>
+    <Fact>
+    Public Sub DieAuftragslisteNimmtDieNeuenArbeitsauftraege()
+        Dim Heute = Date.Today.ToString("yyyy-MM-dd")
+        SqlConnect.RunSql("INSERT INTO KleinteilKopf (Nummer, Art, ErfassungsDatum, Bezeichnung) VALUES ('A-7101', 5, '" & Heute & "', 'Therme')")
+        SqlConnect.RunSql("INSERT INTO KleinteilKopf (Nummer, Art, ErfassungsDatum) VALUES ('A-7102', 1, '" & Heute & "')")
+        SqlConnect.RunSql("INSERT INTO KleinteilKopf (Nummer, Art, ErfassungsDatum) VALUES ('A-7103', 5, '2001-01-01')")
+        Dim Liste = AllgemeineFunktionen.FormularFunktionen.GetLokalSqlResult(RegieAuftrag.LeseArt.Tabelle_ABA_Online, "Vorgang LIKE 'A-71%'", False, True)
+        Assert.Equal("A-7101:Therme", String.Join(",", Liste.DataTable.Rows.Cast(Of DataRow).Select(Function(r) r("Vorgang") & ":" & r("Bezeichnung"))))
+    End Sub
+
+    ''' <summary>The timesheet (097 Stundenzettel): a fitter's hours of the period, in hours, with the site.</summary>
+    <Fact>
+    Public Sub DerStundenzettelZeigtDieStundenDesMonteurs()
+        SqlConnect.RunSql("INSERT INTO Adressen (Nummer, Gruppe, Name1) VALUES (77, 4, 'Monteur Lutz')")
+        SqlConnect.RunSql("INSERT INTO KleinteilKopf (Nummer, Art, B_Suchname) VALUES ('A-7201', 5, 'BERGER')")
+        SqlConnect.RunSql("INSERT INTO KT_ABA_Online_Stunden (KopfNummer, Von, Bis, Dauer, Monteur, LfdNr_Termin, Verrechnet) VALUES ('A-7201', '2024-03-05 08:00:00', '2024-03-05 09:30:00', 90, 77, '01', 0)")
+        SqlConnect.RunSql("INSERT INTO KT_ABA_Online_Stunden (KopfNummer, Von, Bis, Dauer, Monteur, LfdNr_Termin, Verrechnet) VALUES ('A-7201', '2024-04-05 08:00:00', '2024-04-05 09:00:00', 60, 77, '01', 0)")
+        Dim Zettel = New RegieAuftrag().GetStundenZettelDt(#3/1/2024#, #3/31/2024#, 77)
+        Assert.Equal("Monteur Lutz;BERGER;1.5", String.Join("|", Zettel.Rows.Cast(Of DataRow).Select(Function(r) r("MonteurName") & ";" & r("B_Suchname") & ";" & CDbl(r("Dauer_Stunden")).ToString(Globalization.CultureInfo.InvariantCulture))))
+    End Sub
+
 End Class
 
 ''' <summary>One SQL Server stand-in for all test classes.</summary>

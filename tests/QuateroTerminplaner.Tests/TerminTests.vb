@@ -312,4 +312,20 @@ Public Class TerminTests
         Assert.Equal(Tm.LfdNr, CInt(Druck.Rows.Cast(Of DataRow).Single()("LfdNr")))
     End Sub
 
+    <Fact>
+    Public Sub AProjectShownInThePlannerIsBookedOnItsAppointments()
+        Dim RessId = Monteur(49, "Vogt")
+        Dim Tm As New tpTermin With {.Anfang = #4/9/2026 8:00:00 AM#, .Ende = #4/9/2026 12:00:00 PM#, .Dauer = 4, .RessourceId = RessId,
+                                     .ProjektId = 1, .Beschreibung = "Rohbau", .KdNr = 0, .ProjektNr = "P-4901"}
+        Tm.LfdNr = Tm.NeueLfdNr
+        Assert.True(Tm.TerminAnlegen(Nothing, {tpObjekt.GetObjekt(RessId)}, Nothing))
+        Termin(#4/9/2026 1:00:00 PM#, 1, RessId, {tpObjekt.GetObjekt(RessId)})   ' of no project
+
+        tpProjektObjektProvider.ProjektInTerminplanerEinblenden("P-4901", tpProjektObjektProvider.ProjektArt.P, "Halle")
+        Dim Projekt = tpProjektObjektProvider.GetObjektToProjekt("P-4901", tpProjektObjektProvider.ProjektArt.P)
+        Assert.Equal("P-4901 Halle", Projekt.Bezeichnung)
+        Dim Gebucht = tpConnect.GetTagesTermine(tpObjekttypId.Projekt, 0, #4/9/2026#)
+        Assert.Equal({Tm.LfdNr}, Gebucht.Where(Function(t) t.RessourceId = Projekt.RessourceId).Select(Function(t) t.LfdNr))
+    End Sub
+
 End Class

@@ -93,6 +93,57 @@ Public Class ZeitErfassungTests
         Assert.Equal(0, ZeitErfAllgemein.Zeitueberschneidung(821, #3/11/2026#, "08:00", "09:00").Rows.Count)
     End Sub
 
+    ''' <summary>The employee works Mondays and Tuesdays 07:00-16:00 with half an hour's break by his model (8.5 hours).</summary>
+    Private Shared Function Wochenmodell(nr As Integer) As Integer
+        SqlConnect.RunSql("INSERT INTO ZF_Modelle_SollMonatsArbeitszeiten (Bezeichnung) VALUES ('Mo-Di')")
+        Dim modell As Integer = SqlConnect.GetOneValue("SELECT MAX(ModellID) FROM ZF_Modelle_SollMonatsArbeitszeiten")
+        For Each tag In {1, 2}
+            SqlConnect.RunSql("INSERT INTO ZeitErf_WochenModell (WochenID, Wochentag, KategorieID, Pause, Beginn, Ende, Aktiviert) VALUES (" & modell & ", " & tag & ", 1, 0.5, '1899-12-30 07:00:00.000', '1899-12-30 16:00:00.000', 1)")
+        Next
+        SqlConnect.RunSql("INSERT INTO ZF_Personal_SollArbeitszeiten (AdrGruppe, AdrNummer, ModellID, Jahr, FeiertageBezahlen) VALUES (4, " & nr & ", " & modell & ", 2026, 0)")
+        Return modell
+    End Function
+
+    <Fact>
+    Public Sub SollIst_EinesMonats_NachModellFeiertagenUndBuchungen()
+        Wochenmodell(831)
+        SqlConnect.RunSql("INSERT INTO ZF_Personal_Zeiten (AdrGruppe, AdrNummer, BuchungsDatum, Menge, Krank) VALUES (4, 831, '2026-03-10 00:00:00.000', 5, 1)")
+
+        Dim kultur = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")   ' the holidays are German dates
+        Dim maerz, april As DataTable
+        Try
+            maerz = ZeitErfSollIstClass.getSollAZ(831, #3/1/2026#, #3/31/2026#)
+            april = ZeitErfSollIstClass.getSollAZ(831, #4/1/2026#, #4/30/2026#)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = kultur
+        End Try
+        Assert.Equal(31, maerz.Rows.Count)
+        ' Five Mondays and five Tuesdays in March; he booked 5 hours, sick, on Tuesday the 10th.
+        Assert.Equal(85.0, maerz.Rows.Cast(Of DataRow).Sum(Function(r) CDbl(r("SollAZ"))))
+        Assert.Equal("8.5:5:True", String.Join(":", {CDbl(maerz.Rows(9)("SollAZ")).ToString(Globalization.CultureInfo.InvariantCulture), maerz.Rows(9)("IstAZ"), maerz.Rows(9)("Krank")}))
+        ' Easter Monday (6 April) is a holiday that is not paid: four Tuesdays and three Mondays.
+        Assert.Equal(59.5, april.Rows.Cast(Of DataRow).Sum(Function(r) CDbl(r("SollAZ"))))
+    End Sub
+
+    <Fact>
+    Public Sub UeberstundenEintragen_GibtDenMobilenZeitenKategorieUndFaktorIhresZeitfensters()
+        Dim modell = Wochenmodell(832)
+        SqlConnect.RunSql("INSERT INTO ZeitErf_ZeitenWerte (Kst, Lohnart, Multi) VALUES (NULL, NULL, 1.25)")
+        SqlConnect.RunSql("INSERT INTO ZeitErf_WochenModell (WochenID, Wochentag, KategorieID, Pause, Beginn, Ende, Aktiviert, ZeitenWerteID) VALUES (" & modell &
+                          ", 2, 2, 0, '1899-12-30 16:00:00.000', '1899-12-30 00:00:00.000', 1, (SELECT MAX(ZeitenWerteID) FROM ZeitErf_ZeitenWerte))")
+        For Each zeit In {"08:00", "17:00"}
+            SqlConnect.RunSql("INSERT INTO ZeitErf_TOMTOMBuchungen (MonteurNr, Datum, ZeitVon, Multi) VALUES (832, '2026-03-10 00:00:00.000', '1899-12-30 " & zeit & ":00.000', 1)")
+        Next
+
+        Using mobil = MobileZeiten.CreateMobileZeiten()
+            GetType(MobileZeiten).GetMethod("UestdEintragen", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(mobil, Nothing)
+        End Using
+        ' The evening time falls in the model's second window: overtime category 1 at its factor.
+        Dim zeiten = SqlConnect.GetData("SELECT Typ, Multi FROM ZeitErf_TOMTOMBuchungen WHERE MonteurNr = 832 ORDER BY ZeitVon")
+        Assert.Equal({0.0, 1.0, 1.0, 1.25}, zeiten.Rows.Cast(Of DataRow).SelectMany(Function(r) {CDbl(r("Typ")), CDbl(r("Multi"))}))
+    End Sub
+
     Private Shared Function Texte(c As Control) As String
         Return c.Text & " " & String.Join(" ", c.Controls.Cast(Of Control).Select(Function(x) Texte(x)))
     End Function
