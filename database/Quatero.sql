@@ -1512,9 +1512,13 @@ CREATE TABLE DebiVerw_VerbuchteGutschriften (
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [RechNr] nvarchar(10) NOT NULL, [GsNr] nvarchar(10) NOT NULL, [Betrag] float NULL, [Datum] datetime NULL)
 GO
+-- 047 DebiVerwCheckRechnummern: whether an invoice is a credit note (its amount booked on the
+-- account Gutschrift, as DebitorBase books it); the payment date and cost centre as 073 reads them.
 CREATE VIEW DebiVerwView AS
-SELECT r.RechNr, r.KdNr, r.VorgNr, r.RechDatum, r.RechnungVon, r.FiBuGebucht, r.Mahnen,
-       ISNULL((SELECT SUM(b.Betrag) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.OPBerechnung = 1), 0) * -1 AS OPBetrag
+SELECT r.RechNr, r.KdNr, r.VorgNr, r.RechDatum, r.RechnungVon, r.FiBuGebucht, r.Mahnen, r.Kostenstelle,
+       ISNULL((SELECT SUM(b.Betrag) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.OPBerechnung = 1), 0) * -1 AS OPBetrag,
+       (SELECT MAX(b.Datum) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Zahlungseingang') AS ZahlDatum,
+       CAST(CASE WHEN EXISTS (SELECT 1 FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Gutschrift') THEN 1 ELSE 0 END AS bit) AS IstGutschrift
 FROM DebiVerw_Rechnungen r
 GO
 -- GetDebitoren_Faelligkeitsdatum (DebitorBase.GetFälligkeitsDatum): invoice date plus the payment
@@ -5370,6 +5374,8 @@ GO
 -- Each row carries the customer above the installation in KD_Baum (address > installation > due dates),
 -- limited by the address filter: Von/Bis pairs where '%' leaves the bound open, @Ort and @Bemerkung
 -- as LIKE patterns, @Markiert for marked addresses only.
+-- 006: KD_Arbeitsaufträge_StapelErzeugen without a recursive WITH before INSERT and an UPDATE through an alias,
+-- which the SQL Server stand-in does not run.
 CREATE PROCEDURE [dbo].[KD_Arbeitsaufträge_StapelErzeugen] @RechnerID nvarchar(50), @StapelVerwendung int = 0, @Typ int = 1, @FällTyp int = 0, @Anhängen bit = 0,
     @FilterID int = -1, @RegieFeldTyp int = 1, @FälligDatumVon datetime = NULL, @FälligDatumBis datetime = NULL, @FälligBezeichnung nvarchar(255) = N'%',
     @AusstattungsNr int = -1, @SuchnameVon nvarchar(255) = N'%', @SuchnameBis nvarchar(255) = N'%', @Name1Von nvarchar(255) = N'%', @Name1Bis nvarchar(255) = N'%',
@@ -5388,12 +5394,19 @@ BEGIN
     IF @Anhängen = 0 DELETE FROM KD_Temp_AdressenArbeitsaufträge WHERE RechnerID = @RechnerID
     IF @FälligDatumVon IS NULL SET @FälligDatumVon = '19000101'
     IF @FälligDatumBis IS NULL SET @FälligDatumBis = '29991231'
+    -- The nodes below each customer (KD_Baum: address > installation > due dates), down to the next address.
+    CREATE TABLE #KDUnter (BaumID int, AdrNummer int, Typ int)
+    INSERT INTO #KDUnter (BaumID, AdrNummer, Typ) SELECT BaumID, ObjektID, Typ FROM KD_Baum WHERE Typ = 1
+    DECLARE @Vorher int = -1, @Jetzt int = 0
+    WHILE @Jetzt > @Vorher
+    BEGIN
+        SET @Vorher = (SELECT COUNT(*) FROM #KDUnter)
+        INSERT INTO #KDUnter (BaumID, AdrNummer, Typ) SELECT b.BaumID, u.AdrNummer, b.Typ FROM KD_Baum b INNER JOIN #KDUnter u ON b.ParentID = u.BaumID
+            WHERE b.Typ <> 1 AND NOT EXISTS (SELECT 1 FROM #KDUnter x WHERE x.BaumID = b.BaumID)
+        SET @Jetzt = (SELECT COUNT(*) FROM #KDUnter)
+    END
     CREATE TABLE #KDAnlagen (BaumID int, AdrNummer int)
-    WITH Unter (BaumID, AdrNummer, Typ) AS (
-        SELECT BaumID, ObjektID, Typ FROM KD_Baum WHERE Typ = 1
-        UNION ALL
-        SELECT b.BaumID, u.AdrNummer, b.Typ FROM KD_Baum b INNER JOIN Unter u ON b.ParentID = u.BaumID WHERE b.Typ <> 1)
-    INSERT INTO #KDAnlagen (BaumID, AdrNummer) SELECT u.BaumID, u.AdrNummer FROM Unter u
+    INSERT INTO #KDAnlagen (BaumID, AdrNummer) SELECT u.BaumID, u.AdrNummer FROM #KDUnter u
         INNER JOIN Adressen a ON a.Gruppe = 1 AND a.Nummer = u.AdrNummer
         WHERE u.Typ = 2 AND a.Nummer >= @NummerVon AND a.Nummer <= @NummerBis
         AND (@SuchnameVon = N'%' OR a.SuchName >= @SuchnameVon) AND (@SuchnameBis = N'%' OR a.SuchName <= @SuchnameBis)
@@ -5404,27 +5417,24 @@ BEGIN
         AND (@Markiert = 0 OR a.Markiert = 1)
     IF @Typ IN (1, 3)
         INSERT INTO KD_Temp_AdressenArbeitsaufträge (RechnerID, Selektiert, [Übergeben], AdrGruppe, AdrNummer, AusstattungsNummer, BaumID, MakroID,
-            AusstattungsBezeichnung, [FällID], VertragsID, [Fälligkeit], [Fälligkeit hochzählen], FälligkeitsBezeichnung, Wartung, Rechnung, Intervall)
+            AusstattungsBezeichnung, [FällID], VertragsID, [Fälligkeit], [Fälligkeit hochzählen], FälligkeitsBezeichnung, Wartung, Rechnung, Intervall, Suchname, UnterGruppe, Anrede, Name1, Name2, Name3, [Straße], Land, PLZ, Ort, Telefon, Fax, eMail, Website, Briefanrede, [zuHänden], BankName, IBAN, BIC, BLZ, BankKontoNummer, KontoInhaber)
         SELECT @RechnerID, 1, 0, 1, k.AdrNummer, an.AnlageID, k.BaumID, an.MakroID, an.Bezeichnung, f.FälligkeitsID, f.VertragsID, f.[Fälligkeit], 1,
-            f.Bezeichnung, f.Wartung, f.Rechnung, f.Intervall
-        FROM #KDAnlagen k INNER JOIN KD_Baum ab ON ab.BaumID = k.BaumID INNER JOIN KD_Anlagen an ON an.AnlageID = ab.ObjektID
+            f.Bezeichnung, f.Wartung, f.Rechnung, f.Intervall,
+            a.SuchName, a.UnterGruppe, a.Anrede, a.Name1, a.Name2, a.Name3, a.[Straße], a.Land, a.PLZ, a.Ort, a.Telefon, a.Fax, a.eMail, a.Website, a.Briefanrede, a.[zuHänden], a.BankName, a.IBAN, a.BIC, a.BLZ, a.BankKontoNummer, a.KontoInhaber
+        FROM #KDAnlagen k INNER JOIN Adressen a ON a.Gruppe = 1 AND a.Nummer = k.AdrNummer INNER JOIN KD_Baum ab ON ab.BaumID = k.BaumID INNER JOIN KD_Anlagen an ON an.AnlageID = ab.ObjektID
             INNER JOIN KD_Baum fb ON fb.ParentID = k.BaumID AND fb.Typ = 4 INNER JOIN KD_Fälligkeiten f ON f.BaumID = fb.BaumID
         WHERE f.[Fälligkeit] >= @FälligDatumVon AND f.[Fälligkeit] <= @FälligDatumBis AND ISNULL(f.Bezeichnung, N'') LIKE @FälligBezeichnung
             AND (@FällTyp = 0 OR (@FällTyp = 1 AND f.Wartung = 1) OR (@FällTyp = 2 AND f.Rechnung = 1))
         ORDER BY f.[Fälligkeit], k.AdrNummer
     ELSE
         INSERT INTO KD_Temp_AdressenArbeitsaufträge (RechnerID, Selektiert, [Übergeben], AdrGruppe, AdrNummer, AusstattungsNummer, BaumID, MakroID,
-            AusstattungsBezeichnung)
-        SELECT @RechnerID, 1, 0, 1, k.AdrNummer, an.AnlageID, k.BaumID, an.MakroID, an.Bezeichnung
-        FROM #KDAnlagen k INNER JOIN KD_Baum ab ON ab.BaumID = k.BaumID INNER JOIN KD_Anlagen an ON an.AnlageID = ab.ObjektID
+            AusstattungsBezeichnung, Suchname, UnterGruppe, Anrede, Name1, Name2, Name3, [Straße], Land, PLZ, Ort, Telefon, Fax, eMail, Website, Briefanrede, [zuHänden], BankName, IBAN, BIC, BLZ, BankKontoNummer, KontoInhaber)
+        SELECT @RechnerID, 1, 0, 1, k.AdrNummer, an.AnlageID, k.BaumID, an.MakroID, an.Bezeichnung,
+            a.SuchName, a.UnterGruppe, a.Anrede, a.Name1, a.Name2, a.Name3, a.[Straße], a.Land, a.PLZ, a.Ort, a.Telefon, a.Fax, a.eMail, a.Website, a.Briefanrede, a.[zuHänden], a.BankName, a.IBAN, a.BIC, a.BLZ, a.BankKontoNummer, a.KontoInhaber
+        FROM #KDAnlagen k INNER JOIN Adressen a ON a.Gruppe = 1 AND a.Nummer = k.AdrNummer INNER JOIN KD_Baum ab ON ab.BaumID = k.BaumID INNER JOIN KD_Anlagen an ON an.AnlageID = ab.ObjektID
         ORDER BY k.AdrNummer
-    UPDATE KD_Temp_AdressenArbeitsaufträge SET Suchname = a.SuchName, UnterGruppe = a.UnterGruppe, Anrede = a.Anrede, Name1 = a.Name1,
-        Name2 = a.Name2, Name3 = a.Name3, [Straße] = a.[Straße], Land = a.Land, PLZ = a.PLZ, Ort = a.Ort, Telefon = a.Telefon, Fax = a.Fax,
-        eMail = a.eMail, Website = a.Website, Briefanrede = a.Briefanrede, [zuHänden] = a.[zuHänden], BankName = a.BankName, IBAN = a.IBAN,
-        BIC = a.BIC, BLZ = a.BLZ, BankKontoNummer = a.BankKontoNummer, KontoInhaber = a.KontoInhaber
-    FROM KD_Temp_AdressenArbeitsaufträge t INNER JOIN Adressen a ON a.Gruppe = t.AdrGruppe AND a.Nummer = t.AdrNummer
-    WHERE t.RechnerID = @RechnerID
     DROP TABLE #KDAnlagen
+    DROP TABLE #KDUnter
 END
 GO
 GO
@@ -5542,6 +5552,9 @@ CREATE PROCEDURE [dbo].[Kreditoren_ZahlungsausgangBuchen] @ZahlDatum datetime, @
 AS
 BEGIN
     SET NOCOUNT ON
+    DECLARE @LetzteID bigint
+    SELECT @LetzteID = ISNULL(MAX(ID), 0) FROM KrediVerw_Buchungen
+    DELETE FROM KrediVerw_Buchungslog WHERE RechnerId = @RechnerId
     INSERT INTO KrediVerw_Buchungen (RechNr, LiefNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
     SELECT RechNr, LiefNr, 'NO_Vorg', @ZahlDatum, Zahlbetrag, @ZahlGegenKonto, 'Zahlungsausgang', @Konto, 1, 0
     FROM KrediVerw_Temp_RechnungAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(Zahlbetrag, 0) <> 0
@@ -5551,6 +5564,13 @@ BEGIN
     INSERT INTO KrediVerw_Buchungen (RechNr, LiefNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
     SELECT RechNr, LiefNr, 'NO_Vorg', @ZahlDatum, Minderung, @MinderungGegenKonto, 'Minderung', @Konto, 1, 0
     FROM KrediVerw_Temp_RechnungAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(Minderung, 0) <> 0
+    INSERT INTO KrediVerw_Buchungslog (RechnerId, SqlTyp, ID, LiefNr, VorgNr, RechNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht, Tag, KST)
+    SELECT @RechnerId, 'Insert', ID, LiefNr, VorgNr, RechNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht, Tag, KST
+    FROM KrediVerw_Buchungen WHERE ID > @LetzteID
+    INSERT INTO KrediVerw_Buchungslog (RechnerId, SqlTyp, ID, LiefNr, VorgNr, RechNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht, Tag, KST)
+    SELECT @RechnerId, 'Delete', b.ID, b.LiefNr, b.VorgNr, b.RechNr, b.Datum, b.Betrag, b.KontoFiBu, b.KontoEvrovan, b.Bemerkung, b.OPBerechnung, b.FiBuGebucht, b.Tag, b.KST
+    FROM KrediVerw_Buchungen b WHERE b.Tag = 'SkontoVorschlag'
+      AND EXISTS (SELECT ID FROM KrediVerw_Temp_RechnungAuswahlErweitert t WHERE t.RechnerId = @RechnerId AND t.Auswahl = 1 AND t.RechNr = b.RechNr AND t.LiefNr = b.LiefNr)
     DELETE FROM KrediVerw_Buchungen WHERE Tag = 'SkontoVorschlag'
       AND EXISTS (SELECT ID FROM KrediVerw_Temp_RechnungAuswahlErweitert t WHERE t.RechnerId = @RechnerId AND t.Auswahl = 1 AND t.RechNr = KrediVerw_Buchungen.RechNr AND t.LiefNr = KrediVerw_Buchungen.LiefNr)
     DELETE FROM KrediVerw_Temp_RechnungAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1
@@ -5708,70 +5728,6 @@ CREATE TABLE KD_MakrosZeilen ([MakroID] int NOT NULL, [ZeilenNr] smallint NOT NU
 GO
 IF OBJECT_ID(N'dbo.KD_FälligkeitenArten') IS NULL
 CREATE TABLE KD_FälligkeitenArten ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] nvarchar(255) NULL)
-GO
-
--- 006: KD_Arbeitsaufträge_StapelErzeugen without a recursive WITH before INSERT and an UPDATE through an alias,
--- which the SQL Server stand-in does not run.
-ALTER PROCEDURE [dbo].[KD_Arbeitsaufträge_StapelErzeugen] @RechnerID nvarchar(50), @StapelVerwendung int = 0, @Typ int = 1, @FällTyp int = 0, @Anhängen bit = 0,
-    @FilterID int = -1, @RegieFeldTyp int = 1, @FälligDatumVon datetime = NULL, @FälligDatumBis datetime = NULL, @FälligBezeichnung nvarchar(255) = N'%',
-    @AusstattungsNr int = -1, @SuchnameVon nvarchar(255) = N'%', @SuchnameBis nvarchar(255) = N'%', @Name1Von nvarchar(255) = N'%', @Name1Bis nvarchar(255) = N'%',
-    @NummerVon int = 0, @NummerBis int = 2147483647, @StrasseVon nvarchar(255) = N'%', @StrasseBis nvarchar(255) = N'%', @PLZVon nvarchar(255) = N'%',
-    @PLZBis nvarchar(255) = N'%', @Ort nvarchar(255) = N'%', @SelektionAktiv bit = 0, @SelektionSQLKrit nvarchar(max) = N'', @Bemerkung nvarchar(255) = N'%',
-    @Markiert bit = 0, @AusstattungsZeile int = -1, @AusstattungsSpalte int = -1, @AusstattungsVergleichOption int = -1,
-    @AusstattungVergleichMit nvarchar(255) = N'%', @AusstattungVon nvarchar(255) = N'%', @AusstattungBis nvarchar(255) = N'%',
-    @VertragAbschlussVon datetime = NULL, @VertragAbschlussBis datetime = NULL, @VertragEndeVon datetime = NULL, @VertragEndeBis datetime = NULL,
-    @VertragBezeichnung nvarchar(255) = N'%', @UmsatzNettoVon float = 0, @UmsatzNettoBis float = 0, @UmsatzDatumVon datetime = NULL,
-    @UmsatzDatumBis datetime = NULL, @UmsatzInclFremd bit = 0, @SQLFelder nvarchar(max) = N'', @SQLFelderSelect nvarchar(max) = N'',
-    @SQLInteressen nvarchar(max) = N'', @SQLSortierung nvarchar(max) = N'', @ErweitertUnterGruppe int = -1, @ErweitertFilterTyp int = 0,
-    @ErweitertFilterAktiv bit = 0
-AS
-BEGIN
-    SET NOCOUNT ON
-    IF @Anhängen = 0 DELETE FROM KD_Temp_AdressenArbeitsaufträge WHERE RechnerID = @RechnerID
-    IF @FälligDatumVon IS NULL SET @FälligDatumVon = '19000101'
-    IF @FälligDatumBis IS NULL SET @FälligDatumBis = '29991231'
-    -- The nodes below each customer (KD_Baum: address > installation > due dates), down to the next address.
-    CREATE TABLE #KDUnter (BaumID int, AdrNummer int, Typ int)
-    INSERT INTO #KDUnter (BaumID, AdrNummer, Typ) SELECT BaumID, ObjektID, Typ FROM KD_Baum WHERE Typ = 1
-    DECLARE @Vorher int = -1, @Jetzt int = 0
-    WHILE @Jetzt > @Vorher
-    BEGIN
-        SET @Vorher = (SELECT COUNT(*) FROM #KDUnter)
-        INSERT INTO #KDUnter (BaumID, AdrNummer, Typ) SELECT b.BaumID, u.AdrNummer, b.Typ FROM KD_Baum b INNER JOIN #KDUnter u ON b.ParentID = u.BaumID
-            WHERE b.Typ <> 1 AND NOT EXISTS (SELECT 1 FROM #KDUnter x WHERE x.BaumID = b.BaumID)
-        SET @Jetzt = (SELECT COUNT(*) FROM #KDUnter)
-    END
-    CREATE TABLE #KDAnlagen (BaumID int, AdrNummer int)
-    INSERT INTO #KDAnlagen (BaumID, AdrNummer) SELECT u.BaumID, u.AdrNummer FROM #KDUnter u
-        INNER JOIN Adressen a ON a.Gruppe = 1 AND a.Nummer = u.AdrNummer
-        WHERE u.Typ = 2 AND a.Nummer >= @NummerVon AND a.Nummer <= @NummerBis
-        AND (@SuchnameVon = N'%' OR a.SuchName >= @SuchnameVon) AND (@SuchnameBis = N'%' OR a.SuchName <= @SuchnameBis)
-        AND (@Name1Von = N'%' OR a.Name1 >= @Name1Von) AND (@Name1Bis = N'%' OR a.Name1 <= @Name1Bis)
-        AND (@StrasseVon = N'%' OR a.[Straße] >= @StrasseVon) AND (@StrasseBis = N'%' OR a.[Straße] <= @StrasseBis)
-        AND (@PLZVon = N'%' OR a.PLZ >= @PLZVon) AND (@PLZBis = N'%' OR a.PLZ <= @PLZBis)
-        AND ISNULL(a.Ort, N'') LIKE @Ort AND (@Bemerkung = N'%' OR CAST(a.Bemerkung AS nvarchar(max)) LIKE @Bemerkung)
-        AND (@Markiert = 0 OR a.Markiert = 1)
-    IF @Typ IN (1, 3)
-        INSERT INTO KD_Temp_AdressenArbeitsaufträge (RechnerID, Selektiert, [Übergeben], AdrGruppe, AdrNummer, AusstattungsNummer, BaumID, MakroID,
-            AusstattungsBezeichnung, [FällID], VertragsID, [Fälligkeit], [Fälligkeit hochzählen], FälligkeitsBezeichnung, Wartung, Rechnung, Intervall, Suchname, UnterGruppe, Anrede, Name1, Name2, Name3, [Straße], Land, PLZ, Ort, Telefon, Fax, eMail, Website, Briefanrede, [zuHänden], BankName, IBAN, BIC, BLZ, BankKontoNummer, KontoInhaber)
-        SELECT @RechnerID, 1, 0, 1, k.AdrNummer, an.AnlageID, k.BaumID, an.MakroID, an.Bezeichnung, f.FälligkeitsID, f.VertragsID, f.[Fälligkeit], 1,
-            f.Bezeichnung, f.Wartung, f.Rechnung, f.Intervall,
-            a.SuchName, a.UnterGruppe, a.Anrede, a.Name1, a.Name2, a.Name3, a.[Straße], a.Land, a.PLZ, a.Ort, a.Telefon, a.Fax, a.eMail, a.Website, a.Briefanrede, a.[zuHänden], a.BankName, a.IBAN, a.BIC, a.BLZ, a.BankKontoNummer, a.KontoInhaber
-        FROM #KDAnlagen k INNER JOIN Adressen a ON a.Gruppe = 1 AND a.Nummer = k.AdrNummer INNER JOIN KD_Baum ab ON ab.BaumID = k.BaumID INNER JOIN KD_Anlagen an ON an.AnlageID = ab.ObjektID
-            INNER JOIN KD_Baum fb ON fb.ParentID = k.BaumID AND fb.Typ = 4 INNER JOIN KD_Fälligkeiten f ON f.BaumID = fb.BaumID
-        WHERE f.[Fälligkeit] >= @FälligDatumVon AND f.[Fälligkeit] <= @FälligDatumBis AND ISNULL(f.Bezeichnung, N'') LIKE @FälligBezeichnung
-            AND (@FällTyp = 0 OR (@FällTyp = 1 AND f.Wartung = 1) OR (@FällTyp = 2 AND f.Rechnung = 1))
-        ORDER BY f.[Fälligkeit], k.AdrNummer
-    ELSE
-        INSERT INTO KD_Temp_AdressenArbeitsaufträge (RechnerID, Selektiert, [Übergeben], AdrGruppe, AdrNummer, AusstattungsNummer, BaumID, MakroID,
-            AusstattungsBezeichnung, Suchname, UnterGruppe, Anrede, Name1, Name2, Name3, [Straße], Land, PLZ, Ort, Telefon, Fax, eMail, Website, Briefanrede, [zuHänden], BankName, IBAN, BIC, BLZ, BankKontoNummer, KontoInhaber)
-        SELECT @RechnerID, 1, 0, 1, k.AdrNummer, an.AnlageID, k.BaumID, an.MakroID, an.Bezeichnung,
-            a.SuchName, a.UnterGruppe, a.Anrede, a.Name1, a.Name2, a.Name3, a.[Straße], a.Land, a.PLZ, a.Ort, a.Telefon, a.Fax, a.eMail, a.Website, a.Briefanrede, a.[zuHänden], a.BankName, a.IBAN, a.BIC, a.BLZ, a.BankKontoNummer, a.KontoInhaber
-        FROM #KDAnlagen k INNER JOIN Adressen a ON a.Gruppe = 1 AND a.Nummer = k.AdrNummer INNER JOIN KD_Baum ab ON ab.BaumID = k.BaumID INNER JOIN KD_Anlagen an ON an.AnlageID = ab.ObjektID
-        ORDER BY k.AdrNummer
-    DROP TABLE #KDAnlagen
-    DROP TABLE #KDUnter
-END
 GO
 
 -- 036_QuateroMareon: the Mareon portal's lists, one per computer (RechnerID), filled by MareonConnect
@@ -5945,11 +5901,14 @@ END
 GO
 -- Books the selected rows of the payment list: payment, discount, reduction and security
 -- against their counter accounts, on the payment date; the booked rows leave the list.
+-- Each run logs its bookings for the workstation (its earlier run's log is dropped), which Debitoren_BuchungenRueckgaengig undoes.
 CREATE PROCEDURE [dbo].[Debitoren_ZahlungsausgangBuchen] @ZahlDatum datetime, @ZahlGegenKonto nvarchar(50), @SkontoGegenKonto nvarchar(50),
     @MinderungGegenKonto nvarchar(50), @SicherheitGegenKonto nvarchar(50), @RechnerId nvarchar(100), @ZahlTyp int, @Konto nvarchar(255)
 AS
 BEGIN
     SET NOCOUNT ON
+    DECLARE @LetzteID int
+    SELECT @LetzteID = ISNULL(MAX(ID), 0) FROM DebiVerw_Buchungen
     INSERT INTO DebiVerw_Buchungen (RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
     SELECT RechNr, KdNr, VorgNr, @ZahlDatum, Zahlbetrag, @ZahlGegenKonto, 'Zahlungseingang', @Konto, 1, 0
     FROM DebiVerw_TempAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(Zahlbetrag, 0) <> 0
@@ -5963,6 +5922,10 @@ BEGIN
     SELECT RechNr, KdNr, VorgNr, @ZahlDatum, SicherheitEingabe, @SicherheitGegenKonto, 'Sicherheit', @Konto, 1, 0
     FROM DebiVerw_TempAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(SicherheitEingabe, 0) <> 0
     DELETE FROM DebiVerw_TempAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1
+    DELETE FROM DebiVerw_Buchungslog WHERE RechnerId = @RechnerId
+    INSERT INTO DebiVerw_Buchungslog (RechnerId, SqlTyp, ID, KdNr, VorgNr, RechNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht, KST)
+    SELECT @RechnerId, 'Insert', ID, KdNr, VorgNr, RechNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht, KST
+    FROM DebiVerw_Buchungen WHERE ID > @LetzteID
 END
 GO
 -- One dunning level more for an open invoice: a fee booking of the new fee (stored negative, so
@@ -7399,16 +7362,6 @@ BEGIN
         @Abziehen = @IN_Lager_VerplantVonBestandAbziehen, @Referenz = @IN_Lager_VerplantMitReferenzArtikel
 END
 GO
-
--- 047 DebiVerwCheckRechnummern: whether an invoice is a credit note (its amount booked on the
--- account Gutschrift, as DebitorBase books it); the payment date and cost centre as 073 reads them.
-ALTER VIEW DebiVerwView AS
-SELECT r.RechNr, r.KdNr, r.VorgNr, r.RechDatum, r.RechnungVon, r.FiBuGebucht, r.Mahnen, r.Kostenstelle,
-       ISNULL((SELECT SUM(b.Betrag) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.OPBerechnung = 1), 0) * -1 AS OPBetrag,
-       (SELECT MAX(b.Datum) FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Zahlungseingang') AS ZahlDatum,
-       CAST(CASE WHEN EXISTS (SELECT 1 FROM DebiVerw_Buchungen b WHERE b.RechNr = r.RechNr AND b.KontoEvrovan = 'Gutschrift') THEN 1 ELSE 0 END AS bit) AS IstGutschrift
-FROM DebiVerw_Rechnungen r
-GO
 -- Debitoren_GetFehlendeRechnungsnummern (DebiVerwCheckRechnummern): of the invoice numbers like
 -- @RechNrFormat (a prefix and '%') with @RechNrAnzahlZeichen characters (-1: any), invoices
 -- (@Gutschriften 0) or credit notes (1) or both (@GutschriftenEgal 1), the numbers missing between
@@ -7488,7 +7441,7 @@ GO
 -- and outside (Out: older or undated) the ten-year period: small orders (Regie), orders of goods,
 -- projects (customer role 21), invoices (Deb), incoming invoices (Kred), parked orders (Aa) and
 -- appointments; whether an installation hangs below it (vorhKd). Löschen and Bereinigen are the
--- window's ticks. The tills, cost control and price comparisons have no tables in this schema: 0.
+-- window's ticks. The till's receipts count (KassenBelege); cost control and price comparisons have no tables in this schema: 0.
 CREATE PROCEDURE [dbo].[DSGVO_Adressen_Uebersicht] @KdNrVon int, @KdNrBis int
 AS
 BEGIN
@@ -7503,7 +7456,8 @@ BEGIN
     SELECT d.Löschen, d.Bereinigen, d.Nummer, d.Gruppe, d.Name1, d.Name2, d.Strasse, d.Ort,
         (SELECT COUNT(*) FROM KleinteilKopf k WHERE k.KundenNummer = d.Nummer AND k.ErfassungsDatum >= @Frist) AS anzRegieIn,
         (SELECT COUNT(*) FROM KleinteilKopf k WHERE k.KundenNummer = d.Nummer AND ISNULL(k.ErfassungsDatum, '19000101') < @Frist) AS anzRegieOut,
-        0 AS anzKasseIn, 0 AS anzKasseOut,
+        (SELECT COUNT(*) FROM KassenBelege k WHERE k.AdrGruppe = d.Gruppe AND k.AdrNummer = d.Nummer AND k.Datum >= @Frist) AS anzKasseIn,
+        (SELECT COUNT(*) FROM KassenBelege k WHERE k.AdrGruppe = d.Gruppe AND k.AdrNummer = d.Nummer AND ISNULL(k.Datum, '19000101') < @Frist) AS anzKasseOut,
         (SELECT COUNT(*) FROM BestellKopf b WHERE b.KundenNummer = d.Nummer AND b.ErfassungsDatum >= @Frist) AS anzBestellungenIn,
         (SELECT COUNT(*) FROM BestellKopf b WHERE b.KundenNummer = d.Nummer AND ISNULL(b.ErfassungsDatum, '19000101') < @Frist) AS anzBestellungenOut,
         (SELECT COUNT(*) FROM Auftrag p INNER JOIN Auftrag_Adr pa ON pa.AuftragNr = p.AuftragNr AND pa.Gruppe = 21 WHERE pa.AdrNummer = d.Nummer AND p.Datum >= @Frist) AS anzProjektIn,
@@ -9924,48 +9878,6 @@ BEGIN
     EXEC sp_executesql @sql, N'@P varchar(20), @M int', @P = @ProgID, @M = @AuchGedruckteBitMaske
 END
 GO
-
--- 071 AdrStapelDSGVOPruefenDetail, now with the till's receipts (KassenBelege): per customer from @KdNrVon to @KdNrBis, the records inside (In)
--- and outside (Out: older or undated) the ten-year period: small orders (Regie), orders of goods,
--- projects (customer role 21), invoices (Deb), incoming invoices (Kred), parked orders (Aa) and
--- appointments; whether an installation hangs below it (vorhKd). Löschen and Bereinigen are the
--- window's ticks. Cost control and price comparisons have no tables in this schema: 0.
-ALTER PROCEDURE [dbo].[DSGVO_Adressen_Uebersicht] @KdNrVon int, @KdNrBis int
-AS
-BEGIN
-    SET NOCOUNT ON
-    DECLARE @Frist datetime = DATEADD(year, -10, GETDATE())
-    CREATE TABLE #DSGVO (Löschen bit NOT NULL, Bereinigen bit NOT NULL, Nummer int, Gruppe int, Name1 nvarchar(255), Name2 nvarchar(255),
-        Strasse nvarchar(255), Ort nvarchar(255), vorhKd bit NOT NULL)
-    INSERT INTO #DSGVO (Löschen, Bereinigen, Nummer, Gruppe, Name1, Name2, Strasse, Ort, vorhKd)
-    SELECT 0, 0, a.Nummer, a.Gruppe, a.Name1, a.Name2, a.[Straße], a.Ort,
-        CASE WHEN EXISTS (SELECT 1 FROM KD_Baum ab INNER JOIN KD_Baum an ON an.ParentID = ab.BaumID AND an.Typ = 2 WHERE ab.Typ = 1 AND ab.ObjektID = a.Nummer) THEN 1 ELSE 0 END
-    FROM Adressen a WHERE a.Gruppe = 1 AND a.Nummer BETWEEN @KdNrVon AND @KdNrBis
-    SELECT d.Löschen, d.Bereinigen, d.Nummer, d.Gruppe, d.Name1, d.Name2, d.Strasse, d.Ort,
-        (SELECT COUNT(*) FROM KleinteilKopf k WHERE k.KundenNummer = d.Nummer AND k.ErfassungsDatum >= @Frist) AS anzRegieIn,
-        (SELECT COUNT(*) FROM KleinteilKopf k WHERE k.KundenNummer = d.Nummer AND ISNULL(k.ErfassungsDatum, '19000101') < @Frist) AS anzRegieOut,
-        (SELECT COUNT(*) FROM KassenBelege k WHERE k.AdrGruppe = d.Gruppe AND k.AdrNummer = d.Nummer AND k.Datum >= @Frist) AS anzKasseIn,
-        (SELECT COUNT(*) FROM KassenBelege k WHERE k.AdrGruppe = d.Gruppe AND k.AdrNummer = d.Nummer AND ISNULL(k.Datum, '19000101') < @Frist) AS anzKasseOut,
-        (SELECT COUNT(*) FROM BestellKopf b WHERE b.KundenNummer = d.Nummer AND b.ErfassungsDatum >= @Frist) AS anzBestellungenIn,
-        (SELECT COUNT(*) FROM BestellKopf b WHERE b.KundenNummer = d.Nummer AND ISNULL(b.ErfassungsDatum, '19000101') < @Frist) AS anzBestellungenOut,
-        (SELECT COUNT(*) FROM Auftrag p INNER JOIN Auftrag_Adr pa ON pa.AuftragNr = p.AuftragNr AND pa.Gruppe = 21 WHERE pa.AdrNummer = d.Nummer AND p.Datum >= @Frist) AS anzProjektIn,
-        (SELECT COUNT(*) FROM Auftrag p INNER JOIN Auftrag_Adr pa ON pa.AuftragNr = p.AuftragNr AND pa.Gruppe = 21 WHERE pa.AdrNummer = d.Nummer AND ISNULL(p.Datum, '19000101') < @Frist) AS anzProjektOut,
-        (SELECT COUNT(*) FROM DebiVerw_Rechnungen r WHERE r.KdNr = d.Nummer AND r.RechDatum >= @Frist) AS anzDebIn,
-        (SELECT COUNT(*) FROM DebiVerw_Rechnungen r WHERE r.KdNr = d.Nummer AND ISNULL(r.RechDatum, '19000101') < @Frist) AS anzDebOut,
-        (SELECT COUNT(*) FROM KrediVerw_Rechnungen r WHERE r.LiefNr = d.Nummer AND r.RechDatum >= @Frist) AS anzKredIn,
-        (SELECT COUNT(*) FROM KrediVerw_Rechnungen r WHERE r.LiefNr = d.Nummer AND r.RechDatum < @Frist) AS anzKredOut,
-        0 AS anzKost,
-        (SELECT COUNT(*) FROM KT_AuftragsAnnahme_Park p WHERE p.KundenNummer = d.Nummer AND p.Anlage >= @Frist) AS anzAaIn,
-        (SELECT COUNT(*) FROM KT_AuftragsAnnahme_Park p WHERE p.KundenNummer = d.Nummer AND ISNULL(p.Anlage, '19000101') < @Frist) AS anzAaOut,
-        (SELECT COUNT(*) FROM pm_TeilaufgabenKundenVerknüpfung v INNER JOIN pm_ProjektTeilaufgaben t ON t.ProjektID = v.VorgangNr AND t.LfdNr = v.ProjektLfdNr
-            WHERE v.KundenNr = d.Nummer AND t.Anfang >= @Frist) AS anzTermIn,
-        (SELECT COUNT(*) FROM pm_TeilaufgabenKundenVerknüpfung v INNER JOIN pm_ProjektTeilaufgaben t ON t.ProjektID = v.VorgangNr AND t.LfdNr = v.ProjektLfdNr
-            WHERE v.KundenNr = d.Nummer AND ISNULL(t.Anfang, '19000101') < @Frist) AS anzTermOut,
-        0 AS anzPreis, d.vorhKd
-    FROM #DSGVO d ORDER BY d.Nummer
-    DROP TABLE #DSGVO
-END
-GO
 -- 093_QuateroFiBu (LetzteBuchungen): the bookings of the last payment run of each workstation
 -- (RechnerId), as the grid shows them: the booking row (ID = its ID in DebiVerw_Buchungen /
 -- KrediVerw_Buchungen) and SqlTyp 'Insert' (booked) or 'Delete' (removed by the run). The payment
@@ -9983,62 +9895,6 @@ CREATE TABLE [dbo].[KrediVerw_Buchungslog] (
     [ID] BIGINT NOT NULL, [LiefNr] INT NULL, [VorgNr] NVARCHAR(MAX) NULL, [RechNr] NVARCHAR(MAX) NULL, [Datum] DATETIME NULL,
     [Betrag] DECIMAL(18, 2) NULL, [KontoFiBu] NVARCHAR(MAX) NULL, [KontoEvrovan] NVARCHAR(MAX) NULL, [Bemerkung] NVARCHAR(MAX) NULL,
     [OPBerechnung] BIT NULL, [FiBuGebucht] BIT NULL, [Tag] NVARCHAR(MAX) NULL, [KST] NVARCHAR(MAX) NULL)
-GO
--- The payment run as before, now logging its bookings for the workstation (its earlier run's log is dropped).
-ALTER PROCEDURE [dbo].[Debitoren_ZahlungsausgangBuchen] @ZahlDatum datetime, @ZahlGegenKonto nvarchar(50), @SkontoGegenKonto nvarchar(50),
-    @MinderungGegenKonto nvarchar(50), @SicherheitGegenKonto nvarchar(50), @RechnerId nvarchar(100), @ZahlTyp int, @Konto nvarchar(255)
-AS
-BEGIN
-    SET NOCOUNT ON
-    DECLARE @LetzteID int
-    SELECT @LetzteID = ISNULL(MAX(ID), 0) FROM DebiVerw_Buchungen
-    INSERT INTO DebiVerw_Buchungen (RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
-    SELECT RechNr, KdNr, VorgNr, @ZahlDatum, Zahlbetrag, @ZahlGegenKonto, 'Zahlungseingang', @Konto, 1, 0
-    FROM DebiVerw_TempAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(Zahlbetrag, 0) <> 0
-    INSERT INTO DebiVerw_Buchungen (RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
-    SELECT RechNr, KdNr, VorgNr, @ZahlDatum, SkontoEingabe, @SkontoGegenKonto, 'Skonto', @Konto, 1, 0
-    FROM DebiVerw_TempAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(SkontoEingabe, 0) <> 0
-    INSERT INTO DebiVerw_Buchungen (RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
-    SELECT RechNr, KdNr, VorgNr, @ZahlDatum, MinderungEingabe, @MinderungGegenKonto, 'Minderung', @Konto, 1, 0
-    FROM DebiVerw_TempAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(MinderungEingabe, 0) <> 0
-    INSERT INTO DebiVerw_Buchungen (RechNr, KdNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
-    SELECT RechNr, KdNr, VorgNr, @ZahlDatum, SicherheitEingabe, @SicherheitGegenKonto, 'Sicherheit', @Konto, 1, 0
-    FROM DebiVerw_TempAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(SicherheitEingabe, 0) <> 0
-    DELETE FROM DebiVerw_TempAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1
-    DELETE FROM DebiVerw_Buchungslog WHERE RechnerId = @RechnerId
-    INSERT INTO DebiVerw_Buchungslog (RechnerId, SqlTyp, ID, KdNr, VorgNr, RechNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht, KST)
-    SELECT @RechnerId, 'Insert', ID, KdNr, VorgNr, RechNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht, KST
-    FROM DebiVerw_Buchungen WHERE ID > @LetzteID
-END
-GO
-ALTER PROCEDURE [dbo].[Kreditoren_ZahlungsausgangBuchen] @ZahlDatum datetime, @ZahlGegenKonto nvarchar(50), @SkontoGegenKonto nvarchar(50),
-    @MinderungGegenKonto nvarchar(50), @RechnerId nvarchar(100), @ZahlTyp int, @Konto nvarchar(255)
-AS
-BEGIN
-    SET NOCOUNT ON
-    DECLARE @LetzteID bigint
-    SELECT @LetzteID = ISNULL(MAX(ID), 0) FROM KrediVerw_Buchungen
-    DELETE FROM KrediVerw_Buchungslog WHERE RechnerId = @RechnerId
-    INSERT INTO KrediVerw_Buchungen (RechNr, LiefNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
-    SELECT RechNr, LiefNr, 'NO_Vorg', @ZahlDatum, Zahlbetrag, @ZahlGegenKonto, 'Zahlungsausgang', @Konto, 1, 0
-    FROM KrediVerw_Temp_RechnungAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(Zahlbetrag, 0) <> 0
-    INSERT INTO KrediVerw_Buchungen (RechNr, LiefNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
-    SELECT RechNr, LiefNr, 'NO_Vorg', @ZahlDatum, Skonto, @SkontoGegenKonto, 'Skonto', @Konto, 1, 0
-    FROM KrediVerw_Temp_RechnungAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(Skonto, 0) <> 0
-    INSERT INTO KrediVerw_Buchungen (RechNr, LiefNr, VorgNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht)
-    SELECT RechNr, LiefNr, 'NO_Vorg', @ZahlDatum, Minderung, @MinderungGegenKonto, 'Minderung', @Konto, 1, 0
-    FROM KrediVerw_Temp_RechnungAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1 AND ISNULL(Minderung, 0) <> 0
-    INSERT INTO KrediVerw_Buchungslog (RechnerId, SqlTyp, ID, LiefNr, VorgNr, RechNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht, Tag, KST)
-    SELECT @RechnerId, 'Insert', ID, LiefNr, VorgNr, RechNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht, Tag, KST
-    FROM KrediVerw_Buchungen WHERE ID > @LetzteID
-    INSERT INTO KrediVerw_Buchungslog (RechnerId, SqlTyp, ID, LiefNr, VorgNr, RechNr, Datum, Betrag, KontoFiBu, KontoEvrovan, Bemerkung, OPBerechnung, FiBuGebucht, Tag, KST)
-    SELECT @RechnerId, 'Delete', b.ID, b.LiefNr, b.VorgNr, b.RechNr, b.Datum, b.Betrag, b.KontoFiBu, b.KontoEvrovan, b.Bemerkung, b.OPBerechnung, b.FiBuGebucht, b.Tag, b.KST
-    FROM KrediVerw_Buchungen b WHERE b.Tag = 'SkontoVorschlag'
-      AND EXISTS (SELECT ID FROM KrediVerw_Temp_RechnungAuswahlErweitert t WHERE t.RechnerId = @RechnerId AND t.Auswahl = 1 AND t.RechNr = b.RechNr AND t.LiefNr = b.LiefNr)
-    DELETE FROM KrediVerw_Buchungen WHERE Tag = 'SkontoVorschlag'
-      AND EXISTS (SELECT ID FROM KrediVerw_Temp_RechnungAuswahlErweitert t WHERE t.RechnerId = @RechnerId AND t.Auswahl = 1 AND t.RechNr = KrediVerw_Buchungen.RechNr AND t.LiefNr = KrediVerw_Buchungen.LiefNr)
-    DELETE FROM KrediVerw_Temp_RechnungAuswahlErweitert WHERE RechnerId = @RechnerId AND Auswahl = 1
-END
 GO
 -- Debitoren_BuchungenRueckgaengig (LetzteBuchungen, "Zurücksetzen"): undoes the logged bookings of
 -- the workstation: the booked rows are deleted, removed rows booked again; the log is emptied.
@@ -10130,6 +9986,7 @@ GO
 -- prices changed on or after @IN_PreisAenderungDatum and whose EK isn't fixed (EKFest) get EK =
 -- the net price, or else the list price (Brutto, else Werks) times EKMulti: @IN_EkMulti, or for
 -- -1 the discount group's 1 - Rabatt / 100.
+-- Articles without any date count as changed since @IN_PreisAenderungDatum.
 CREATE PROCEDURE [dbo].[ArtikelEkBerechen] @IN_HKZ varchar(4) = '*', @IN_RabattGrp varchar(255) = '*', @IN_EkMulti float = -1,
     @IN_PreisAenderungDatum datetime = '19800101'
 AS
@@ -10138,10 +9995,10 @@ BEGIN
     UPDATE Artikel SET EKMulti = CASE WHEN @IN_EkMulti >= 0 THEN @IN_EkMulti
             ELSE 1 - ISNULL((SELECT r.Rabatt FROM RabattGruppen r WHERE r.HKZ = Artikel.HKZ AND r.Nummer = Artikel.RabattGr), 0) / 100 END
     WHERE (@IN_HKZ = '*' OR HKZ = @IN_HKZ) AND (@IN_RabattGrp = '*' OR RabattGr = @IN_RabattGrp) AND ISNULL(EKFest, 0) = 0
-      AND ISNULL(PreisAenderungsDatum, AnlageDatum) >= @IN_PreisAenderungDatum
+      AND ISNULL(PreisAenderungsDatum, ISNULL(AnlageDatum, @IN_PreisAenderungDatum)) >= @IN_PreisAenderungDatum
     UPDATE Artikel SET EK = CASE WHEN ISNULL(Netto, 0) <> 0 THEN Netto ELSE ISNULL(NULLIF(Brutto, 0), ISNULL(Werks, 0)) * EKMulti END
     WHERE (@IN_HKZ = '*' OR HKZ = @IN_HKZ) AND (@IN_RabattGrp = '*' OR RabattGr = @IN_RabattGrp) AND ISNULL(EKFest, 0) = 0
-      AND ISNULL(PreisAenderungsDatum, AnlageDatum) >= @IN_PreisAenderungDatum
+      AND ISNULL(PreisAenderungsDatum, ISNULL(AnlageDatum, @IN_PreisAenderungDatum)) >= @IN_PreisAenderungDatum
 END
 GO
 -- The article text search table (Artikel_TextSucheAufbauen, 087 and the settings of 068): one row
@@ -10500,22 +10357,6 @@ BEGIN
     DROP TABLE #TPProjektTermine
 END
 GO
-
--- ArtikelEkBerechen: articles without any date count as changed since @IN_PreisAenderungDatum.
-ALTER PROCEDURE [dbo].[ArtikelEkBerechen] @IN_HKZ varchar(4) = '*', @IN_RabattGrp varchar(255) = '*', @IN_EkMulti float = -1,
-    @IN_PreisAenderungDatum datetime = '19800101'
-AS
-BEGIN
-    SET NOCOUNT ON
-    UPDATE Artikel SET EKMulti = CASE WHEN @IN_EkMulti >= 0 THEN @IN_EkMulti
-            ELSE 1 - ISNULL((SELECT r.Rabatt FROM RabattGruppen r WHERE r.HKZ = Artikel.HKZ AND r.Nummer = Artikel.RabattGr), 0) / 100 END
-    WHERE (@IN_HKZ = '*' OR HKZ = @IN_HKZ) AND (@IN_RabattGrp = '*' OR RabattGr = @IN_RabattGrp) AND ISNULL(EKFest, 0) = 0
-      AND ISNULL(PreisAenderungsDatum, ISNULL(AnlageDatum, @IN_PreisAenderungDatum)) >= @IN_PreisAenderungDatum
-    UPDATE Artikel SET EK = CASE WHEN ISNULL(Netto, 0) <> 0 THEN Netto ELSE ISNULL(NULLIF(Brutto, 0), ISNULL(Werks, 0)) * EKMulti END
-    WHERE (@IN_HKZ = '*' OR HKZ = @IN_HKZ) AND (@IN_RabattGrp = '*' OR RabattGr = @IN_RabattGrp) AND ISNULL(EKFest, 0) = 0
-      AND ISNULL(PreisAenderungsDatum, ISNULL(AnlageDatum, @IN_PreisAenderungDatum)) >= @IN_PreisAenderungDatum
-END
-GO
 -- Datanorm import (087 Datanorm, 004/099 screens): the files registered for loading, the archives
 -- found beside them, the loading speed per workstation, the faults a check finds, and the lines
 -- read from the files (Artikel_Datanorm_txt_Einlesen) until they are taken into the articles.
@@ -10607,138 +10448,8 @@ GO
 -- a fixed purchase price keeps its prices; with @MitPreisabweichung a price that moves by more than
 -- @ProzAbweichung percent stays and goes into DATANORM_Fehler. Nothing is taken without
 -- @SätzeÜbernehmen.
+-- Written in the forms the stand-in runs (no UPDATE ... FROM without its table).
 CREATE PROCEDURE [dbo].[Artikel_Datanorm_Übernehmen] @HKZ varchar(4), @ProzAbweichung float = 0, @SätzeÜbernehmen bit = 1,
-    @MitPreisabweichung bit = 0, @SätzeFüllen bit = 1, @MitMatchcode bit = 0, @MitKurzText bit = 0, @GesperrteNichtÄndern bit = 0,
-    @LagerLöschen bit = 0, @RechnerName varchar(100) = '', @MitHistorie bit = 0, @LohnminutenFaktor bit = 0
-AS
-BEGIN
-    SET NOCOUNT ON
-    IF @SätzeÜbernehmen = 0 RETURN
-    DECLARE @Nr int = 0, @Jetzt datetime = GETDATE()
-    CREATE TABLE #DnRest (ZeilenNr int NOT NULL, Art varchar(1) NULL, Rest nvarchar(max) NULL)
-    CREATE TABLE #DnFeld (ZeilenNr int NOT NULL, Nr int NOT NULL, Wert nvarchar(max) NULL)
-    INSERT INTO #DnRest (ZeilenNr, Art, Rest) SELECT ZeilenNr, LEFT(Satz, 1), Satz + ';' FROM Artikel_Datanorm_Zeilen WHERE LEFT(Satz, 1) IN ('A', 'B', 'P', 'T', 'R')
-    WHILE EXISTS (SELECT 1 FROM #DnRest WHERE CHARINDEX(';', Rest) > 0)
-    BEGIN
-        SET @Nr = @Nr + 1
-        INSERT INTO #DnFeld (ZeilenNr, Nr, Wert) SELECT ZeilenNr, @Nr, LTRIM(RTRIM(LEFT(Rest, CHARINDEX(';', Rest) - 1))) FROM #DnRest WHERE CHARINDEX(';', Rest) > 0
-        UPDATE #DnRest SET Rest = SUBSTRING(Rest, CHARINDEX(';', Rest) + 1, LEN(Rest) + 1) WHERE CHARINDEX(';', Rest) > 0
-    END
-    CREATE TABLE #DnArt (ZeilenNr int, Vkz varchar(1), BestellNr varchar(255), Text1 varchar(255), Text2 varchar(255), PreisKz varchar(1),
-        PreisPer int, ME varchar(255), Preis float, RabattGr varchar(255), WG varchar(255), LangText varchar(255))
-    INSERT INTO #DnArt SELECT r.ZeilenNr,
-        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 2), (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 3),
-        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 5), (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 6),
-        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 7),
-        CASE (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 8) WHEN '1' THEN 10 WHEN '2' THEN 100 WHEN '3' THEN 1000 ELSE 1 END,
-        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 9),
-        CAST(NULLIF((SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 10), '') AS float) / 100,
-        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 11), (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 12),
-        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 13)
-    FROM #DnRest r WHERE r.Art = 'A'
-    -- P records: up to three prices a line, each as if it were an A record's price.
-    SET @Nr = 0
-    WHILE @Nr < 3
-    BEGIN
-        INSERT INTO #DnArt (ZeilenNr, Vkz, BestellNr, PreisKz, Preis)
-        SELECT r.ZeilenNr, 'P', n.Wert, (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 4 + 8 * @Nr),
-            CAST(NULLIF((SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 5 + 8 * @Nr), '') AS float) / 100
-        FROM #DnRest r INNER JOIN #DnFeld n ON n.ZeilenNr = r.ZeilenNr AND n.Nr = 3 + 8 * @Nr
-        WHERE r.Art = 'P' AND ISNULL(n.Wert, '') <> ''
-        SET @Nr = @Nr + 1
-    END
-    DELETE FROM #DnArt WHERE ISNULL(BestellNr, '') = ''
-
-    -- Deletions (into the recycle bin).
-    UPDATE Artikel SET Gelöscht = 1, LöschDatum = @Jetzt
-    WHERE HKZ = @HKZ AND BestellNr IN (SELECT BestellNr FROM #DnArt WHERE Vkz = 'L') AND ISNULL(Gelöscht, 0) = 0
-      AND (@LagerLöschen = 1 OR NOT EXISTS (SELECT 1 FROM LagerKopf k WHERE k.ArtikelIdent = Artikel.Nummer AND ISNULL(k.Lagerbestand, 0) <> 0))
-    IF @LagerLöschen = 1
-        UPDATE LagerKopf SET Gelöscht = 1, LöschDatum = @Jetzt WHERE ISNULL(Gelöscht, 0) = 0
-          AND ArtikelIdent IN (SELECT Nummer FROM Artikel WHERE HKZ = @HKZ AND BestellNr IN (SELECT BestellNr FROM #DnArt WHERE Vkz = 'L'))
-    -- New articles.
-    INSERT INTO Artikel (HKZ, BestellNr, Text1, Text2, MatchCode, PreisPer, MengenEinheit, RabattGr, HauptWarenGruppe, LangTextSchluessel,
-        EKFest, VKListeFest, VKZuschlagFest, LohnMinutenManuell, Gelöscht, AnlageDatum)
-    SELECT @HKZ, d.BestellNr, d.Text1, d.Text2, UPPER(LEFT(ISNULL(d.Text1, ''), 15)), d.PreisPer, d.ME, d.RabattGr, d.WG, d.LangText, 0, 0, 0, 0, 0, @Jetzt
-    FROM #DnArt d WHERE d.Vkz IN ('N', 'A') AND d.ZeilenNr = (SELECT MAX(x.ZeilenNr) FROM #DnArt x WHERE x.BestellNr = d.BestellNr AND x.Vkz IN ('N', 'A'))
-      AND NOT EXISTS (SELECT 1 FROM Artikel a WHERE a.HKZ = @HKZ AND a.BestellNr = d.BestellNr)
-    -- Changed articles: what the A record carries.
-    UPDATE Artikel SET AenderungsDatum = @Jetzt, Gelöscht = 0, LöschDatum = NULL,
-        Text1 = CASE WHEN @MitKurzText = 1 OR AnlageDatum = @Jetzt THEN d.Text1 ELSE Artikel.Text1 END,
-        Text2 = CASE WHEN @MitKurzText = 1 OR AnlageDatum = @Jetzt THEN d.Text2 ELSE Artikel.Text2 END,
-        MatchCode = CASE WHEN @MitMatchcode = 1 THEN UPPER(LEFT(ISNULL(d.Text1, ''), 15)) ELSE Artikel.MatchCode END,
-        PreisPer = d.PreisPer, MengenEinheit = d.ME, RabattGr = d.RabattGr, HauptWarenGruppe = d.WG, LangTextSchluessel = d.LangText
-    FROM #DnArt d WHERE d.Vkz IN ('N', 'A') AND Artikel.HKZ = @HKZ AND Artikel.BestellNr = d.BestellNr
-    -- Prices of A and P records, the last one of an article counts.
-    CREATE TABLE #DnPreis (BestellNr varchar(255), PreisKz varchar(1), Preis float)
-    INSERT INTO #DnPreis SELECT d.BestellNr, d.PreisKz, d.Preis FROM #DnArt d
-    WHERE d.Vkz <> 'L' AND d.Preis IS NOT NULL AND d.ZeilenNr = (SELECT MAX(x.ZeilenNr) FROM #DnArt x WHERE x.BestellNr = d.BestellNr AND x.Vkz <> 'L' AND x.Preis IS NOT NULL)
-    IF @MitPreisabweichung = 1
-    BEGIN
-        INSERT INTO DATANORM_Fehler (Datei, Satz, Fehler)
-        SELECT @HKZ, a.BestellNr, 'Preisabweichung über ' + CAST(@ProzAbweichung AS varchar(20)) + ' %: ' + CAST(ISNULL(CASE WHEN p.PreisKz = '2' THEN a.Netto ELSE a.Brutto END, 0) AS varchar(30)) + ' -> ' + CAST(p.Preis AS varchar(30))
-        FROM Artikel a INNER JOIN #DnPreis p ON p.BestellNr = a.BestellNr
-        WHERE a.HKZ = @HKZ AND ISNULL(CASE WHEN p.PreisKz = '2' THEN a.Netto ELSE a.Brutto END, 0) <> 0
-          AND ABS(p.Preis - CASE WHEN p.PreisKz = '2' THEN a.Netto ELSE a.Brutto END) > ABS(CASE WHEN p.PreisKz = '2' THEN a.Netto ELSE a.Brutto END) * @ProzAbweichung / 100
-        DELETE FROM #DnPreis WHERE BestellNr IN (SELECT Satz FROM DATANORM_Fehler WHERE Datei = @HKZ AND Fehler LIKE 'Preisabweichung%')
-    END
-    IF @GesperrteNichtÄndern = 1
-        DELETE FROM #DnPreis WHERE BestellNr IN (SELECT BestellNr FROM Artikel WHERE HKZ = @HKZ AND ISNULL(EKFest, 0) = 1)
-    UPDATE Artikel SET PreisAenderungsDatum = @Jetzt, LetzterBrutto = Brutto, LetzterNetto = Netto,
-        Brutto = CASE WHEN p.PreisKz = '2' THEN Artikel.Brutto ELSE p.Preis END, Netto = CASE WHEN p.PreisKz = '2' THEN p.Preis ELSE Artikel.Netto END
-    FROM #DnPreis p WHERE Artikel.HKZ = @HKZ AND Artikel.BestellNr = p.BestellNr
-    -- B records.
-    UPDATE Artikel SET
-        MatchCode = CASE WHEN (@MitMatchcode = 1 OR AnlageDatum = @Jetzt) AND ISNULL((SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = b.ZeilenNr AND f.Nr = 4), '') <> ''
-            THEN (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = b.ZeilenNr AND f.Nr = 4) ELSE Artikel.MatchCode END,
-        AlternativeArtikelNr = (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = b.ZeilenNr AND f.Nr = 5),
-        KatalogSeite = (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = b.ZeilenNr AND f.Nr = 6),
-        CU_Gewicht = CAST(NULLIF((SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = b.ZeilenNr AND f.Nr = 9), '') AS float) / 100,
-        EuroArtikelNr = (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = b.ZeilenNr AND f.Nr = 10),
-        VerpackungsMenge = CAST(NULLIF((SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = b.ZeilenNr AND f.Nr = 14), '') AS int)
-    FROM #DnRest b INNER JOIN #DnFeld n ON n.ZeilenNr = b.ZeilenNr AND n.Nr = 3
-    WHERE b.Art = 'B' AND Artikel.HKZ = @HKZ AND Artikel.BestellNr = n.Wert
-    -- T records: the text numbers in the file replace their lines.
-    CREATE TABLE #DnText (TextNummer varchar(255), ZeilenNr int, [Text] varchar(max))
-    INSERT INTO #DnText SELECT n.Wert, CAST(z.Wert AS int), (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = t.ZeilenNr AND f.Nr = 7)
-    FROM #DnRest t INNER JOIN #DnFeld n ON n.ZeilenNr = t.ZeilenNr AND n.Nr = 3 INNER JOIN #DnFeld z ON z.ZeilenNr = t.ZeilenNr AND z.Nr = 5
-    WHERE t.Art = 'T' AND ISNULL(z.Wert, '') <> ''
-    INSERT INTO #DnText SELECT n.Wert, CAST(z.Wert AS int), (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = t.ZeilenNr AND f.Nr = 10)
-    FROM #DnRest t INNER JOIN #DnFeld n ON n.ZeilenNr = t.ZeilenNr AND n.Nr = 3 INNER JOIN #DnFeld z ON z.ZeilenNr = t.ZeilenNr AND z.Nr = 8
-    WHERE t.Art = 'T' AND ISNULL(z.Wert, '') <> ''
-    DELETE FROM ArtikelTexte WHERE HKZ = @HKZ AND TextNummer IN (SELECT TextNummer FROM #DnText)
-    INSERT INTO ArtikelTexte (HKZ, TextNummer, ZeilenNr, [Text]) SELECT @HKZ, TextNummer, ZeilenNr, MAX([Text]) FROM #DnText GROUP BY TextNummer, ZeilenNr
-    -- R records: the discount groups.
-    CREATE TABLE #DnRabatt (Nummer varchar(255), RabattKz varchar(10), Rabatt float, Bezeichnung varchar(255))
-    INSERT INTO #DnRabatt SELECT n.Wert, (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 4),
-        CAST(NULLIF((SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 5), '') AS float) / 100,
-        (SELECT Wert FROM #DnFeld f WHERE f.ZeilenNr = r.ZeilenNr AND f.Nr = 6)
-    FROM #DnRest r INNER JOIN #DnFeld n ON n.ZeilenNr = r.ZeilenNr AND n.Nr = 3 WHERE r.Art = 'R' AND ISNULL(n.Wert, '') <> ''
-    UPDATE RabattGruppen SET RabattKz = d.RabattKz, Rabatt = d.Rabatt, Bezeichnung = ISNULL(d.Bezeichnung, RabattGruppen.Bezeichnung)
-    FROM #DnRabatt d WHERE RabattGruppen.HKZ = @HKZ AND RabattGruppen.Nummer = d.Nummer
-    INSERT INTO RabattGruppen (HKZ, Nummer, Bezeichnung, RabattKz, Rabatt)
-    SELECT @HKZ, d.Nummer, d.Bezeichnung, d.RabattKz, d.Rabatt FROM #DnRabatt d
-    WHERE NOT EXISTS (SELECT 1 FROM RabattGruppen g WHERE g.HKZ = @HKZ AND g.Nummer = d.Nummer)
-    DELETE FROM Artikel_Datanorm_Zeilen
-    DROP TABLE #DnRabatt
-    DROP TABLE #DnText
-    DROP TABLE #DnPreis
-    DROP TABLE #DnArt
-    DROP TABLE #DnFeld
-    DROP TABLE #DnRest
-END
-GO
--- After a Datanorm import: the purchase prices of the dealer's articles (ArtikelEkBerechen).
-CREATE PROCEDURE [dbo].[Artikel_Datanorm_EkBerechnungNachEinlesen] @HKZ varchar(4)
-AS
-BEGIN
-    SET NOCOUNT ON
-    EXEC ArtikelEkBerechen @HKZ, '*', -1, '19800101'
-END
-GO
-
--- Artikel_Datanorm_Übernehmen in the forms the stand-in runs (no UPDATE ... FROM without its table).
-ALTER PROCEDURE [dbo].[Artikel_Datanorm_Übernehmen] @HKZ varchar(4), @ProzAbweichung float = 0, @SätzeÜbernehmen bit = 1,
     @MitPreisabweichung bit = 0, @SätzeFüllen bit = 1, @MitMatchcode bit = 0, @MitKurzText bit = 0, @GesperrteNichtÄndern bit = 0,
     @LagerLöschen bit = 0, @RechnerName varchar(100) = '', @MitHistorie bit = 0, @LohnminutenFaktor bit = 0
 AS
@@ -10873,4 +10584,19 @@ BEGIN
     DROP TABLE #DnFeld
     DROP TABLE #DnRest
 END
+GO
+-- After a Datanorm import: the purchase prices of the dealer's articles (ArtikelEkBerechen).
+CREATE PROCEDURE [dbo].[Artikel_Datanorm_EkBerechnungNachEinlesen] @HKZ varchar(4)
+AS
+BEGIN
+    SET NOCOUNT ON
+    EXEC ArtikelEkBerechen @HKZ, '*', -1, '19800101'
+END
+GO
+
+-- An article's own texts (TabellenManagen.EigenenTextHolen/EigenenTextSchreiben, 087): its name,
+-- short texts and long text, in place of the dealer's.
+IF OBJECT_ID(N'dbo.ArtikelEigeneTexte') IS NULL
+CREATE TABLE [dbo].[ArtikelEigeneTexte] ([Nummer] INT NOT NULL PRIMARY KEY, [Bezeichnung] VARCHAR(255) NULL, [Bestellnummer] VARCHAR(255) NULL,
+    [Text1] VARCHAR(255) NULL, [Text2] VARCHAR(255) NULL, [TextFeld] VARCHAR(MAX) NULL)
 GO

@@ -285,6 +285,11 @@ Partial Public Class frmKurzBrief
         End Using
     End Sub
 
+    ''' <summary>The letter's print template (form 6810 of the letter program), the one printing uses, in the Access host's print wizard.</summary>
+    Private Sub cmdEditBriefVorlage_Click(sender As Object, e As EventArgs) Handles cmdEditBriefVorlage.Click
+        If App.IsTest Then MsgBox("Access starten!") Else App.AccessApplication.Run("OpenDruckenWizzard", 6810, cmbVorlage.SelectedIndex)
+    End Sub
+
     Private Sub cmdSignatur_Click(sender As Object, e As EventArgs) Handles cmdSignatur.Click
         Using f As New frmKurzBriefSignatur(UserID)
             f.ShowDialog(Me)

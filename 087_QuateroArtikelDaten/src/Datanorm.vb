@@ -176,7 +176,7 @@ Public Class Datanorm
       objSqlCommand.AddParameter("@MitKurzText", SqlDbType.Bit, Vorgaben.KurztextÄndern.ToString)
       objSqlCommand.AddParameter("@GesperrteNichtÄndern", SqlDbType.Bit, Vorgaben.GesperrtePreiseNichtÄndern.ToString)
       objSqlCommand.AddParameter("@LagerLöschen", SqlDbType.Bit, Vorgaben.LagerLöschen.ToString)
-      objSqlCommand.AddParameter("@RechnerName", SqlDbType.Bit, Vorgaben.RechnerName.ToString)
+      objSqlCommand.AddParameter("@RechnerName", SqlDbType.VarChar, 100, Vorgaben.RechnerName)
       objSqlCommand.AddParameter("@MitHistorie", SqlDbType.Bit, Vorgaben.MitHistorie.ToString)
       objSqlCommand.AddParameter("@LohnminutenFaktor", SqlDbType.Bit, Vorgaben.FaktorLohnÄndern.ToString)
 

@@ -229,6 +229,24 @@ Public Class Engine
                 For Each o In DirectCast(s, DropProcedureStatement).Objects
                     Sqlite("DELETE FROM __procs WHERE name = @n", "@n", o.BaseIdentifier.Value)
                 Next
+            Case TypeOf s Is BulkInsertStatement ' each line of the file a row, its fields (FIELDTERMINATOR, else tab) the table's columns in order, missing ones NULL
+                Dim b = DirectCast(s, BulkInsertStatement), sep = vbTab, cp = 1252, cols As New List(Of String)
+                For Each o In b.Options.OfType(Of LiteralBulkInsertOption)()
+                    If o.OptionKind = BulkInsertOptionKind.FieldTerminator Then sep = o.Value.Value
+                    If o.OptionKind = BulkInsertOptionKind.CodePage AndAlso IsNumeric(o.Value.Value) Then cp = CInt(o.Value.Value)
+                Next
+                Using cmd = Command("SELECT * FROM " & R(b.To) & " LIMIT 0"), rd = cmd.ExecuteReader()
+                    For i = 0 To rd.FieldCount - 1 : cols.Add(rd.GetName(i)) : Next
+                End Using
+                Dim n = 0
+                For Each line In File.ReadAllLines(b.From.Value, Encoding.GetEncoding(cp))
+                    Dim f = If(sep = "", {line}, line.Split({sep}, StringSplitOptions.None)), pairs As New List(Of Object)
+                    For i = 0 To Math.Min(f.Length, cols.Count) - 1 : pairs.Add("@p" & i) : pairs.Add(f(i)) : Next
+                    Sqlite("INSERT INTO " & R(b.To) & " (" & String.Join(", ", cols.Take(pairs.Count \ 2).Select(Function(c) Q(c))) & ") VALUES (" &
+                           String.Join(", ", Enumerable.Range(0, pairs.Count \ 2).Select(Function(i) "@p" & i)) & ")", pairs.ToArray())
+                    n += 1
+                Next
+                RowCount = n : Done(n, Not NoCount, &HC3S)
             Case TypeOf s Is DeclareVariableStatement
                 For Each d In DirectCast(s, DeclareVariableStatement).Declarations
                     Dim v As New Var With {.Decl = TypeText(d.DataType)}

@@ -109,4 +109,62 @@ Public Class ArtikelDatenTests
         Assert.Equal(25.0, CDbl(SqlConnect.DLookUp("Preis", "ArtikelPreise", "PreisGruppe='G1'")))
     End Sub
 
+    <Fact>
+    Public Sub ACustomersPriceOfAnArticleComesFromItsPriceGroupAndDiscountGroup()
+        Call New RabattGruppenTableAdapters.RabattGruppenTableAdapter().Insert("0007", "R2", "Armaturen", "A", 40, 0, 10, "Z3", 1, 20, "Z4")
+        Artikel("0007", "K-1", "Mischer", 100, "R2")
+        Dim Ident As Long = CLng(SqlConnect.DLookUp("Nummer", "Artikel", "HKZ='0007' AND BestellNr='K-1'"))
+        SqlConnect.RunSql("INSERT INTO ArtikelPreise (ArtikelIdent, PreisGruppe, Preis) VALUES (" & Ident & ", 'K1', 80)")
+
+        ' The customer's price group gives the list price; the purchase price is the list price less the group's discount.
+        Dim P As New Preise With {.Ident = Ident, .PreisGruppe = "K1"}
+        P.ArtikelPreis()
+        Assert.Equal({60.0, 80.0, 1.1}, {P.EK, P.VK_Liste, Math.Round(P.VKMultiAuftrag, 6)})
+        Assert.Equal({"Brutto", "Z3", "Z4"}, {P.PreisArt, P.Rab_ZuschlagGruppeAuftrag, P.Rab_ZuschlagGruppeKleinteile})
+        ' Without a price group the article's own list price holds.
+        P = New Preise With {.Ident = Ident}
+        P.ArtikelPreis()
+        Assert.Equal(100.0, P.VK_Liste)
+    End Sub
+
+    <Fact>
+    Public Sub ADatanormFileIsReadAndTakenIntoTheArticles()
+        SqlConnect.RunSql("INSERT INTO Händler (Nummer, Name) VALUES ('0008', 'Großhandel')")
+        Dim Ordner As String = IO.Path.Combine(IO.Path.GetTempPath(), "Datanorm_" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(IO.Path.Combine(Ordner, "Server"))
+        Dim Datei As String = IO.Path.Combine(Ordner, "DATANORM.001")
+        IO.File.WriteAllLines(Datei, {"V;040;Lieferung", "R;N;R5;1;2500;Rohre;", "A;N;D-1;00;Kupferrohr 15;weich;1;0;m;1250;R5;WR;T1;",
+                                      "B;N;D-1;KUPFER15;;;;;;4012345678901;", "T;N;T1;;1;;Erste Zeile;2;;Zweite Zeile;"}, Text.Encoding.GetEncoding(1252))
+        ' The server reads its copy of the file, here on the same machine.
+        Dim D As New Datanorm("0008")
+        D.Vorgaben.PfadLokal = IO.Path.Combine(Ordner, "Server")
+        D.Vorgaben.PfadServer = D.Vorgaben.PfadLokal
+        ' A box (an error) would fail the import, not block it.
+        Dim Boxen As New List(Of String)
+        Dim Schliessen As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler Schliessen.Tick, Sub()
+                                        For Each f In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).Where(Function(x) x.Modal).ToList()
+                                            Boxen.Add(f.Text) : f.Close()
+                                        Next
+                                    End Sub
+        Schliessen.Start()
+        Assert.True(D.DatanormDateiEinspielen(Datei, True))
+        ' The wait window's worker saves its log and closes it through the window thread, as the program's message loop lets it.
+        Dim Bis = Now.AddSeconds(20)
+        While System.Windows.Forms.Application.OpenForms.OfType(Of Quatero.Artikel.Utilities.WarteFensterEinSpielen)().Any() AndAlso Now < Bis
+            System.Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(20)
+        End While
+        Schliessen.Dispose()
+        Assert.Empty(Boxen)
+        Assert.Empty(System.Windows.Forms.Application.OpenForms.OfType(Of Quatero.Artikel.Utilities.WarteFensterEinSpielen)())
+
+        Dim A = SqlConnect.OpenDataset("SELECT * FROM Artikel WHERE HKZ='0008'").Tables(0).Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"D-1", "Kupferrohr 15", "weich", "KUPFER15", "4012345678901", "R5"}, {A!BestellNr, A!Text1, A!Text2, A!MatchCode, A!EuroArtikelNr, A!RabattGr})
+        ' The list price in cents; the purchase price after the file's discount of 25 %.
+        Assert.Equal({12.5, 9.375}, {CDbl(A!Brutto), CDbl(A!EK)})
+        Dim Texte As New TabellenManagen With {.Ident = CLng(A!Nummer)}
+        Assert.Equal("Erste Zeile" & vbCrLf & "Zweite Zeile", Texte.ArtikelText(Sätze.TextArt_Artikel.ArtikelText, False))
+        Assert.Equal(0, CInt(SqlConnect.DCount("ID", "DatanormDateienEingespielt", "Einspielen<>0")))
+    End Sub
+
 End Class

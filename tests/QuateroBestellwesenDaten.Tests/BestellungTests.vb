@@ -146,10 +146,12 @@ Public Class BestellungTests
 
         Dim bestellung As New BestellungAnlegen With {.VonLager = 1, .AuffuellArt = 1, .VonWarenGruppe = "WL", .BisWarenGruppe = "WL",
                                                       .DatenQuelle = Vorgabewerte.eDatenQuelle.Lager}
-        ' Closes the message a price lookup may show (its procedure ArtikelPreis belongs to the article part).
+        ' The article prices (ArtikelPreis) and texts (Artikel_Text) are read without an error box: one that appears is noted and closed.
+        Dim Fehlermeldung As Boolean = False
         Dim Schliessen As New System.Windows.Forms.Timer With {.Interval = 200}
         AddHandler Schliessen.Tick, Sub()
                                         For Each f In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).Where(Function(x) x.Modal).ToList()
+                                            Fehlermeldung = True
                                             f.Close()
                                         Next
                                     End Sub
@@ -162,6 +164,7 @@ Public Class BestellungTests
         Quatero.Basis.DataSets.clsDBConnect.SetDBConnectString(Verbindung)
         Assert.True(bestellung.LagerBestellung())
         Schliessen.Dispose()
+        Assert.False(Fehlermeldung)
         Dim auswahl As New clsDaten_BestellElementeAuswahl
         auswahl.Lesen(clsDaten_BestellElementeAuswahl.eLeseArt.Alle)
         Dim zeile = auswahl.Rows.Single()
