@@ -10600,3 +10600,182 @@ IF OBJECT_ID(N'dbo.ArtikelEigeneTexte') IS NULL
 CREATE TABLE [dbo].[ArtikelEigeneTexte] ([Nummer] INT NOT NULL PRIMARY KEY, [Bezeichnung] VARCHAR(255) NULL, [Bestellnummer] VARCHAR(255) NULL,
     [Text1] VARCHAR(255) NULL, [Text2] VARCHAR(255) NULL, [TextFeld] VARCHAR(MAX) NULL)
 GO
+
+-- ===== issue 20: tables, views and first rows that the Quatero jobs read and the schema lacked =====
+
+-- The SEPA / DTAUS payment run of the creditors (104 KrediVerwZahlungsausgang.DatenAufbereiten writes
+-- one row per transfer and computer; 093 BankDTAUS shows and edits them) and its twin of the debtors'
+-- direct debits (047 DebiVerwStapelverarbeitung, DebiDruckProvider).
+CREATE TABLE Auftrag_Kreditoren_VarDTDaten (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] nvarchar(100) NOT NULL,
+    [EmpfBLZ] varchar(8) NULL, [EmpfKonto] varchar(10) NULL, [EmpfIBAN] varchar(34) NULL, [EmpfBIC] varchar(11) NULL,
+    [AuftrBLZ] varchar(8) NULL, [AuftrKonto] varchar(10) NULL, [AuftrIBAN] varchar(34) NULL, [AuftrBIC] varchar(11) NULL,
+    [GläubigerID] varchar(35) NULL, [AuftrKontoID] int NULL, [BetragEUR] varchar(20) NULL, [BetragEURCent] varchar(2) NULL,
+    [ZahlBetrag] float NULL, [Empfänger] nvarchar(27) NULL, [Auftraggeber] nvarchar(27) NULL,
+    [Verwendg1] nvarchar(255) NULL, [Verwendg2] nvarchar(255) NULL, [Verwendg3] nvarchar(255) NULL, [Währung] varchar(1) NULL,
+    [RechNr] nvarchar(255) NULL, [LiefNummer] int NULL, [Gruppe] int NULL, [SkontoSatz] float NULL, [SkontoBetrag] float NULL,
+    [RechBetrag] float NULL)
+GO
+CREATE TABLE DebiVerw_DTAUS (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] nvarchar(100) NOT NULL,
+    [EmpfBLZ] varchar(8) NULL, [EmpfKonto] varchar(10) NULL, [EmpfIBAN] varchar(34) NULL, [EmpfBIC] varchar(11) NULL,
+    [AuftrBLZ] varchar(8) NULL, [AuftrKonto] varchar(10) NULL, [AuftrIBAN] varchar(34) NULL, [AuftrBIC] varchar(11) NULL,
+    [GläubigerID] varchar(35) NULL, [Mandatsnummer] varchar(35) NULL, [MandatsDatum] datetime NULL, [Lastschriftsequenz] varchar(4) NULL,
+    [AuftrKontoID] int NULL, [BetragEUR] varchar(20) NULL, [BetragEURCent] varchar(2) NULL, [Betrag] float NULL,
+    [Empfänger] nvarchar(27) NULL, [Auftraggeber] nvarchar(27) NULL,
+    [Verwendg1] nvarchar(255) NULL, [Verwendg2] nvarchar(255) NULL, [Verwendg3] nvarchar(255) NULL, [Währung] varchar(1) NULL,
+    [RechNr] nvarchar(255) NULL, [RechDatum] datetime NULL, [KundNummer] int NULL, [Gruppe] int NULL, [SkontoSatz] float NULL,
+    [SkontoBetrag] float NULL, [RechBetrag] float NULL)
+GO
+
+-- The kinds of element of the customer-service tree (006 KDBaumProvider.BaumAddElements joins KD_Baum.Typ
+-- to it and orders by Sortierung): one row per KDObjectTyp (014), in its order.
+CREATE TABLE KD_Typen (
+    [Typ] int NOT NULL PRIMARY KEY,
+    [Sortierung] int NOT NULL)
+GO
+-- Adresse, Beschreibung (installation), Messwerte, Fälligkeiten, Vertrag, Positionen, Hyperlinks,
+-- Checkliste, Bilder, IndividuelleCheckliste.
+INSERT INTO KD_Typen (Typ, Sortierung) VALUES (1, 1), (2, 2), (3, 3), (4, 4), (5, 5), (6, 6), (7, 7), (8, 8), (9, 9), (10, 10)
+GO
+
+-- The field map of 071's Outlook export (AdrOutlookExport): one row per field of the address batch
+-- (AdrAuswahlStapel; "SelektionN" stands for UserDefN), with the Outlook field it goes to (one of the
+-- window's list). The window edits OutlookFeld only, so a fresh installation holds the rows.
+CREATE TABLE AdrOutlookEvrovanFelder (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [FeldName] nvarchar(50) NOT NULL,
+    [OutlookFeld] nvarchar(50) NULL)
+GO
+INSERT INTO AdrOutlookEvrovanFelder (FeldName, OutlookFeld) VALUES
+    (N'Anrede', N'Anrede'), (N'Name1', N'Nachname'), (N'Name2', N'Vorname'), (N'Name3', N'Nicht zugewiesen'),
+    (N'Straße', N'Adresse geschäftlich: Strasse'), (N'PLZ', N'Adresse geschäftlich: PLZ'), (N'Ort', N'Adresse geschäftlich: Ort'),
+    (N'Land', N'Adresse geschäftlich: Land'), (N'Telefon', N'Telefon geschäftlich'), (N'Fax', N'Fax geschäftlich'),
+    (N'mobil', N'Mobiltelefon'), (N'eMail', N'E-Mail'), (N'Bemerkung', N'Notizen'),
+    (N'Selektion1', N'Nicht zugewiesen'), (N'Selektion2', N'Nicht zugewiesen'), (N'Selektion3', N'Nicht zugewiesen'),
+    (N'Selektion4', N'Nicht zugewiesen'), (N'Selektion5', N'Nicht zugewiesen'), (N'Selektion6', N'Nicht zugewiesen'),
+    (N'Selektion7', N'Nicht zugewiesen'), (N'Selektion8', N'Nicht zugewiesen'), (N'Selektion9', N'Nicht zugewiesen'),
+    (N'Selektion10', N'Nicht zugewiesen'), (N'Selektion11', N'Nicht zugewiesen'), (N'Selektion12', N'Nicht zugewiesen')
+GO
+
+-- The RALDEREL catalogue of 042: chapters, assemblies, components and services, each level split into
+-- subdivisions ("Teil"), the labour minutes of a service per subdivision, qualifications and their
+-- prices, cycles and the export variants. A new chapter, assembly, component or service gets its
+-- subdivision rows (the first one "Grundwerte") from the triggers below, as the callers expect
+-- (clsRALDERELBaugruppe.Add, clsRALDERELBauelement.Add and the import read them right after the insert).
+CREATE TABLE RALDEREL_tabKapitel (
+    [KapitelID] int NOT NULL PRIMARY KEY, [KapitelName] varchar(250) NULL)
+GO
+CREATE TABLE RALDEREL_tabKapitelUnterteilung (
+    [KapitelTeilID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [KapitelID] int NOT NULL, [Bezeichnung] varchar(250) NULL)
+GO
+CREATE TABLE RALDEREL_tabBaugruppe (
+    [FID_KapitelID] int NOT NULL, [BaugruppeID] int NOT NULL, [BaugruppeName] varchar(250) NULL,
+    PRIMARY KEY ([FID_KapitelID], [BaugruppeID]))
+GO
+CREATE TABLE RALDEREL_tabBaugruppeUnterteilung (
+    [BaugruppeTeilID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [FID_KapitelID] int NOT NULL, [KapitelTeilID] int NOT NULL,
+    [BaugruppeID] int NOT NULL, [Bezeichnung] varchar(250) NULL)
+GO
+CREATE TABLE RALDEREL_tabBauelement (
+    [FID_KapitelID] int NOT NULL, [FID_BaugruppeID] int NOT NULL, [BauelementID] int NOT NULL, [BauelementName] varchar(250) NULL,
+    PRIMARY KEY ([FID_KapitelID], [FID_BaugruppeID], [BauelementID]))
+GO
+CREATE TABLE RALDEREL_tabBauelementUnterteilung (
+    [BauelementTeilID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [FID_KapitelID] int NOT NULL, [KapitelTeilID] int NOT NULL,
+    [FID_BaugruppeID] int NOT NULL, [BaugruppeTeilID] int NOT NULL, [BauelementID] int NOT NULL, [Bezeichnung] varchar(250) NULL)
+GO
+CREATE TABLE RALDEREL_tabLeistung (
+    [FID_KapitelID] int NOT NULL, [FID_BaugruppeID] int NOT NULL, [FID_BauelementID] int NOT NULL, [LeistungID] int NOT NULL,
+    [LeistungText] varchar(250) NULL, [Ausführung] varchar(50) NULL, [Zyklus] int NULL, [Lohnminuten] float NULL,
+    PRIMARY KEY ([FID_KapitelID], [FID_BaugruppeID], [FID_BauelementID], [LeistungID]))
+GO
+CREATE TABLE RALDEREL_tabLeistungLohnminuten (
+    [KapitelTeilID] int NOT NULL, [BaugruppeTeilID] int NOT NULL, [BauelementTeilID] int NOT NULL, [LeistungID] int NOT NULL,
+    [Ausführung] varchar(50) NULL, [Zyklus] int NULL, [LohnminutenAbsolut] bit NOT NULL DEFAULT (1), [Lohnminuten] float NULL,
+    [FaktorGrundLohnminuten] float NOT NULL DEFAULT (1), [IstGrundWert] bit NOT NULL DEFAULT (0),
+    PRIMARY KEY ([KapitelTeilID], [BaugruppeTeilID], [BauelementTeilID], [LeistungID]))
+GO
+CREATE TABLE RALDEREL_tabQualifikation (
+    [QualiID] int NOT NULL PRIMARY KEY, [Bezeichnung] varchar(250) NULL, [Kuerzel] varchar(20) NULL)
+GO
+CREATE TABLE RALDEREL_tabBauelementQualifikation (
+    [BauelementTeilID] int NOT NULL, [QualiID] int NOT NULL, [PreisProLohnMinute] float NULL, [PreisProLohnMinuteAbsolut] bit NULL,
+    [PreisProLohnMinuteMulti] float NULL, [IstGrundWert] bit NULL,
+    PRIMARY KEY ([BauelementTeilID], [QualiID]))
+GO
+CREATE TABLE RALDEREL_tabLeistungLohnminutenQualifikation (
+    [KapitelTeilID] int NOT NULL, [BaugruppeTeilID] int NOT NULL, [BauelementTeilID] int NOT NULL, [LeistungID] int NOT NULL,
+    [QualiID] int NOT NULL, [PreisProLohnMinute] float NULL, [PreisProLohnMinuteAbsolut] bit NULL, [PreisProLohnMinuteMulti] float NULL,
+    [IstGrundWert] bit NULL,
+    PRIMARY KEY ([KapitelTeilID], [BaugruppeTeilID], [BauelementTeilID], [LeistungID], [QualiID]))
+GO
+-- The cycles of a service (clsRALDERELDatenzugriff.TypZyklus; the import maps the catalogue's texts to them).
+CREATE TABLE RALDEREL_tabZyklus (
+    [ZyklusID] int NOT NULL PRIMARY KEY, [Bezeichnung] varchar(50) NULL)
+GO
+INSERT INTO RALDEREL_tabZyklus (ZyklusID, Bezeichnung) VALUES (0, ''), (101, '1 Woche'), (102, '2 Wochen'), (104, '4 Wochen'),
+    (1001, '1 Monat'), (1002, '2 Monate'), (1003, '3 Monate'), (1006, '6 Monate'), (1009, '9 Monate'), (1012, '12 Monate'),
+    (1018, '18 Monate'), (1024, '24 Monate')
+GO
+-- How a selection goes to an order (Export.TypExportMöglichkeiten per level); the first in SortID order is
+-- the standard. A fresh installation holds the variant that the settings window offers for a new row.
+CREATE TABLE RALDEREL_tabExportVariante (
+    [ID] smallint IDENTITY(1,1) NOT NULL PRIMARY KEY, [SortID] int NULL, [Bezeichnung] varchar(250) NOT NULL DEFAULT (''),
+    [KapitelExportArt] smallint NOT NULL DEFAULT (1), [BaugruppeExportArt] smallint NOT NULL DEFAULT (1),
+    [BauelementLeistungExportArt] smallint NOT NULL DEFAULT (8), [Standard] bit NULL)
+GO
+INSERT INTO RALDEREL_tabExportVariante (SortID, Bezeichnung, KapitelExportArt, BaugruppeExportArt, BauelementLeistungExportArt)
+    VALUES (1, 'Bauelemente als Pakete', 1, 1, 8)
+GO
+CREATE TRIGGER RALDEREL_tabKapitel_Unterteilungen ON RALDEREL_tabKapitel AFTER INSERT AS
+    INSERT INTO RALDEREL_tabKapitelUnterteilung (KapitelID, Bezeichnung) SELECT KapitelID, 'Grundwerte' FROM inserted
+GO
+CREATE TRIGGER RALDEREL_tabBaugruppe_Unterteilungen ON RALDEREL_tabBaugruppe AFTER INSERT AS
+    INSERT INTO RALDEREL_tabBaugruppeUnterteilung (FID_KapitelID, KapitelTeilID, BaugruppeID, Bezeichnung)
+    SELECT i.FID_KapitelID, k.KapitelTeilID, i.BaugruppeID, 'Grundwerte'
+    FROM inserted i INNER JOIN RALDEREL_tabKapitelUnterteilung k ON k.KapitelID = i.FID_KapitelID
+GO
+CREATE TRIGGER RALDEREL_tabBauelement_Unterteilungen ON RALDEREL_tabBauelement AFTER INSERT AS
+    INSERT INTO RALDEREL_tabBauelementUnterteilung (FID_KapitelID, KapitelTeilID, FID_BaugruppeID, BaugruppeTeilID, BauelementID, Bezeichnung)
+    SELECT i.FID_KapitelID, b.KapitelTeilID, i.FID_BaugruppeID, b.BaugruppeTeilID, i.BauelementID, 'Grundwerte'
+    FROM inserted i INNER JOIN RALDEREL_tabBaugruppeUnterteilung b ON b.FID_KapitelID = i.FID_KapitelID AND b.BaugruppeID = i.FID_BaugruppeID
+GO
+-- A new service gets its labour minutes in every subdivision of its component; the one of the lowest
+-- subdivision is the base value (IstGrundWert) that the others refer to.
+CREATE TRIGGER RALDEREL_tabLeistung_Unterteilungen ON RALDEREL_tabLeistung AFTER INSERT AS
+    INSERT INTO RALDEREL_tabLeistungLohnminuten (KapitelTeilID, BaugruppeTeilID, BauelementTeilID, LeistungID, Ausführung, Zyklus,
+        LohnminutenAbsolut, Lohnminuten, FaktorGrundLohnminuten, IstGrundWert)
+    SELECT u.KapitelTeilID, u.BaugruppeTeilID, u.BauelementTeilID, i.LeistungID, i.Ausführung, i.Zyklus, 1, i.Lohnminuten, 1,
+        CASE WHEN u.BauelementTeilID = (SELECT MIN(m.BauelementTeilID) FROM RALDEREL_tabBauelementUnterteilung m
+            WHERE m.FID_KapitelID = u.FID_KapitelID AND m.FID_BaugruppeID = u.FID_BaugruppeID AND m.BauelementID = u.BauelementID) THEN 1 ELSE 0 END
+    FROM inserted i INNER JOIN RALDEREL_tabBauelementUnterteilung u
+        ON u.FID_KapitelID = i.FID_KapitelID AND u.FID_BaugruppeID = i.FID_BaugruppeID AND u.BauelementID = i.FID_BauelementID
+GO
+-- Every component subdivision with the levels above it (the Excel export of frmWizzardP1).
+CREATE VIEW RALDEREL_AuswahlBaum AS
+    SELECT k.KapitelID, k.KapitelName, ku.KapitelTeilID, g.BaugruppeID, g.BaugruppeName, gu.BaugruppeTeilID,
+        e.BauelementID, e.BauelementName, eu.BauelementTeilID, eu.Bezeichnung AS BezBauelementUnterteilung
+    FROM RALDEREL_tabKapitel k
+    INNER JOIN RALDEREL_tabKapitelUnterteilung ku ON ku.KapitelID = k.KapitelID
+    INNER JOIN RALDEREL_tabBaugruppeUnterteilung gu ON gu.KapitelTeilID = ku.KapitelTeilID
+    INNER JOIN RALDEREL_tabBaugruppe g ON g.FID_KapitelID = gu.FID_KapitelID AND g.BaugruppeID = gu.BaugruppeID
+    INNER JOIN RALDEREL_tabBauelementUnterteilung eu ON eu.BaugruppeTeilID = gu.BaugruppeTeilID
+    INNER JOIN RALDEREL_tabBauelement e ON e.FID_KapitelID = eu.FID_KapitelID AND e.FID_BaugruppeID = eu.FID_BaugruppeID AND e.BauelementID = eu.BauelementID
+GO
+-- Every qualification for every component subdivision, "benötigt" where the subdivision has it, with its
+-- prices (frmBauelementBearbeiten.LoadQualifikationen); unassigned ones as the service window shows them.
+CREATE VIEW SVDMA_BauelementQualifikation AS
+    SELECT q.QualiID, u.BauelementTeilID, CASE WHEN b.QualiID IS NULL THEN 0 ELSE 1 END AS [benötigt], q.Bezeichnung,
+        ISNULL(b.PreisProLohnMinute, 0) AS PreisProLohnMinute, ISNULL(b.PreisProLohnMinuteAbsolut, 1) AS PreisProLohnMinuteAbsolut,
+        ISNULL(b.PreisProLohnMinuteMulti, 1) AS PreisProLohnMinuteMulti, ISNULL(b.IstGrundWert, 0) AS IstGrundWert
+    FROM RALDEREL_tabBauelementUnterteilung u CROSS JOIN RALDEREL_tabQualifikation q
+    LEFT JOIN RALDEREL_tabBauelementQualifikation b ON b.BauelementTeilID = u.BauelementTeilID AND b.QualiID = q.QualiID
+GO
+
+-- First rows of a fresh installation: the home currency (Vorgabe "Hauswaehrung", default 1: Waehrung.GetHauswaehrung,
+-- 049) and the salutations (the address windows' lists; 069 EvalREBFormel computes its formula on a row of Anreden).
+INSERT INTO [Währungen] (WKZID, WKZ, FaktorEUR, DINWKZ) VALUES (1, 'EUR', 1, 'EUR')
+INSERT INTO Anreden (Anrede, Briefanrede) VALUES (N'Herr', N'Sehr geehrter Herr'), (N'Frau', N'Sehr geehrte Frau'),
+    (N'Firma', N'Sehr geehrte Damen und Herren')
+GO

@@ -23,6 +23,8 @@ Public Class Engine
     Private Vars As New Dictionary(Of String, Var)
     Private Tokens As IList(Of TSqlParserToken)
     Private Rules As Dictionary(Of Integer, List(Of TSqlFragment))
+    ''' <summary>While a trigger is written: inserted/deleted as the SQLite row (NEW/OLD) they stand for.</summary>
+    Private TriggerRows As Dictionary(Of String, String)
     Private ReadOnly Active As New HashSet(Of TSqlFragment)
     Private ReadOnly Used As New HashSet(Of String)
     Private LastError As TSqlError
@@ -225,6 +227,26 @@ Public Class Engine
                 Used.Clear()
                 Sqlite("INSERT OR REPLACE INTO __funcs (name, params, body) VALUES (@n, @p, @b)", "@n", f.Name.BaseIdentifier.Value, "@p", ps, "@b", body)
                 AddFunction(f.Name.BaseIdentifier.Value, ps, body)
+            Case TypeOf s Is CreateTriggerStatement ' AFTER INSERT/UPDATE/DELETE: a SQLite trigger per action, run for each row; inserted/deleted are that row
+                Dim t = DirectCast(s, CreateTriggerStatement), table = t.TriggerObject.Name.BaseIdentifier.Value
+                Dim cols As New List(Of String)
+                Using cmd = Con.CreateCommand()
+                    cmd.CommandText = "SELECT name FROM pragma_table_info(@t)" : cmd.Parameters.AddWithValue("@t", table)
+                    Using rd = cmd.ExecuteReader()
+                        While rd.Read() : cols.Add(rd.GetString(0)) : End While
+                    End Using
+                End Using
+                For Each a In t.TriggerActions
+                    TriggerRows = New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+                    If a.TriggerActionType <> TriggerActionType.Delete Then TriggerRows("inserted") = "(SELECT " & String.Join(", ", cols.Select(Function(c) "NEW." & Q(c) & " AS " & Q(c))) & ")"
+                    If a.TriggerActionType <> TriggerActionType.Insert Then TriggerRows("deleted") = "(SELECT " & String.Join(", ", cols.Select(Function(c) "OLD." & Q(c) & " AS " & Q(c))) & ")"
+                    Try
+                        NonQuery("CREATE TRIGGER " & Q(t.Name.BaseIdentifier.Value & "_" & a.TriggerActionType.ToString()) & " AFTER " & a.TriggerActionType.ToString().ToUpperInvariant() &
+                                 " ON " & Q(table) & " FOR EACH ROW BEGIN " & String.Concat(t.StatementList.Statements.Select(Function(x) Dml(x) & "; ")) & "END")
+                    Finally
+                        TriggerRows = Nothing
+                    End Try
+                Next
             Case TypeOf s Is DropProcedureStatement
                 For Each o In DirectCast(s, DropProcedureStatement).Objects
                     Sqlite("DELETE FROM __procs WHERE name = @n", "@n", o.BaseIdentifier.Value)
@@ -641,7 +663,9 @@ Public Class Engine
                 Return True
             Case TypeOf f Is QuerySpecification : Return DirectCast(f, QuerySpecification).TopRowFilter IsNot Nothing
             Case TypeOf f Is BinaryExpression : Return DirectCast(f, BinaryExpression).BinaryExpressionType = BinaryExpressionType.Add
-            Case TypeOf f Is NamedTableReference : Return DirectCast(f, NamedTableReference).TableHints.Count > 0
+            Case TypeOf f Is NamedTableReference
+                Dim t = DirectCast(f, NamedTableReference)
+                Return t.TableHints.Count > 0 OrElse {"inserted", "deleted"}.Contains(t.SchemaObject.BaseIdentifier.Value.ToLowerInvariant())
             Case TypeOf f Is SelectScalarExpression
                 Dim s = DirectCast(f, SelectScalarExpression)
                 Return If(s.ColumnName Is Nothing, Not TypeOf s.Expression Is ColumnReferenceExpression, s.ColumnName.FirstTokenIndex < s.Expression.FirstTokenIndex)
@@ -751,7 +775,8 @@ Public Class Engine
                 Dim b = DirectCast(g, BinaryExpression)
                 Return "TSQL_ADD(" & R(b.FirstExpression) & ", " & R(b.SecondExpression) & ")"
             Case TypeOf g Is NamedTableReference
-                Dim t = DirectCast(g, NamedTableReference)
+                Dim t = DirectCast(g, NamedTableReference), row As String = Nothing
+                If TriggerRows IsNot Nothing AndAlso TriggerRows.TryGetValue(t.SchemaObject.BaseIdentifier.Value, row) Then Return row & " AS " & Q(If(t.Alias Is Nothing, t.SchemaObject.BaseIdentifier.Value, t.Alias.Value))
                 Return R(t.SchemaObject) & If(t.Alias Is Nothing, "", " AS " & Q(t.Alias.Value))
             Case Else
                 Dim s = DirectCast(g, SelectScalarExpression)

@@ -51,7 +51,6 @@ Public Class KontoueberwachungTests
 
     <Fact>
     Public Sub EineBankdateiWirdEingelesenDenOffenenPostenZugeordnetUndGebucht()
-        Sql("INSERT INTO Währungen (WKZID, WKZ, FaktorEUR, DINWKZ) VALUES (1, 'EUR', 1, 'EUR')")
         Sql("INSERT INTO Auftrag_Kreditoren_KtoStammdaten (Kontonummer, Kontoname, AktBuchungsMonat, IstKassenkonto, InKassenbuchAktiv, StartbelegNr, FibuKontoNr, Währung) " &
             "VALUES ('4711', 'Hausbank', '" & Date.Today.ToString("yyyy-MM-dd") & "', 0, 1, 1, '1200', 1)")
         Dim konto = CInt(SqlConnect.GetOneValue("SELECT MAX(ID) FROM Auftrag_Kreditoren_KtoStammdaten"))

@@ -67,7 +67,6 @@ Public Class KreditorenTests
 
     <Fact>
     Public Sub EineEingangsrechnungWirdImKreditorenfensterAngelegtUndGebucht()
-        Sql("INSERT INTO Währungen (WKZID, WKZ, FaktorEUR, DINWKZ) VALUES (1, 'EUR', 1, 'EUR')")
         Lieferant(70010, "Heizung Huber")
         Dim verw As KrediVerw = KrediVerw.Create()
         verw.Show()
@@ -90,6 +89,8 @@ Public Class KreditorenTests
             Assert.Equal(30, k.Zahlziel)
             Assert.Equal(119, k.GetRechBetrag())
             Assert.Equal(119, k.GetOPBetrag())
+            ' The home currency of a fresh database (Vorgabe Hauswaehrung 1).
+            Assert.Equal("EUR", CStr(SqlConnect.GetOneValue("SELECT Hauswährung FROM KrediVerw_Rechnungen WHERE RechNr = 'ER-4711'")))
             Assert.Equal(-119, k.GetBuchungsSumme(KreditorEvrovanKonto.Eingangsrechnung))
             ' After saving, the view shows the new invoice in its list.
             Dim liste = Feld(Of DataGridView)(verw, "grdOPs")
@@ -189,6 +190,38 @@ Public Class KreditorenTests
         Assert.Equal({250.0, 0.0}, {rech.GetOPBetrag(), gs.GetOPBetrag()})
         Assert.True(KrediConnect.Kreditoren_GutschriftAusbuchen("ER-70", "GS-70", 70070, 50))
         Assert.Equal({300.0, -50.0}, {rech.GetOPBetrag(), gs.GetOPBetrag()})
+    End Sub
+
+    <Fact>
+    Public Sub DerSepaLaufBereitetDieAusgewählteRechnungFürDieBankdateiAuf()
+        Sql("INSERT INTO Adressen (Nummer, SuchName, Name1, Gruppe, IBAN, BIC) VALUES (70080, 'Bau Berg', 'Bau Berg', 1, 'DE02120300000000202051', 'BYLADEM1001')")
+        Rechnung("ER-80", 70080, 490.5)
+        Dim liste = KrediConnect.GetKreditoren_ZahlungGefiltert(New KrediFilter With {.VonLiefNr = 70080, .BisLiefNr = 70080}, True)
+        liste.DataTable.Rows(0)("Auswahl") = True
+        liste.SaveChanges()
+        ' As the payment view's "SEPA" entry does: the rows for the bank file, shown in 093's dialog.
+        Dim zeilen As New List(Of String)
+        Dim uhr As New Timer With {.Interval = 200}
+        AddHandler uhr.Tick, Sub()
+                                 Dim dlg = Application.OpenForms.OfType(Of Quatero.FiBu.BankDTAUS)().FirstOrDefault()
+                                 If dlg Is Nothing Then Return
+                                 uhr.Stop()
+                                 zeilen.AddRange(Feld(Of DataGridView)(dlg, "grdNavigation").Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("BetragKomplett").Value)))
+                                 dlg.Close()
+                             End Sub
+        uhr.Start()
+        Using lauf As New KrediVerwZahlungsausgang(New KrediFilter With {.VonLiefNr = 70080, .BisLiefNr = 70080}, False)
+            lauf.Show()
+            GetType(KrediVerwZahlungsausgang).GetMethod("DatenAufbereiten", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                Invoke(lauf, New Object() {Quatero.FiBu.BankDTAUS.Ansicht.Kreditoren, -1, False, False})
+        End Using
+        uhr.Dispose()
+        Assert.Equal({"490,50"}, zeilen)
+        Dim dt = SqlConnect.GetData("SELECT * FROM Auftrag_Kreditoren_VarDTDaten WHERE RechnerId='" & SqlConnect.GetSqlComputerId() & "'")
+        Dim z = dt.Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"Bau Berg", "DE02120300000000202051", "BYLADEM1001", "ER-80", "70080", "1"},
+                     {CStr(z("Empfänger")), CStr(z("EmpfIBAN")), CStr(z("EmpfBIC")), CStr(z("RechNr")), CStr(z("LiefNummer")), CStr(z("Währung"))})
+        Assert.Equal(490.5, CDbl(z("ZahlBetrag")))
     End Sub
 
 End Class

@@ -37,6 +37,40 @@ Public Class KDStapelTests
     End Function
 
     <Fact>
+    Public Sub DerBaumZeigtDenVertragEinesKunden()
+        Dim adr As New Adresse With {.Gruppe = AdrGruppe.Kunde}
+        Assert.True(adr.AnlegenLeerSatz())
+        adr.SuchName = "Baum Vertrag"
+        adr.Name1 = "Baum Vertrag"
+        adr.Speichern()
+        Dim vertrag As New KDVertrag With {.Bezeichnung = "Gold"}
+        Assert.True(vertrag.Anlegen() > 0)
+        KDBaumProviderBasis.AddChild(KDBaumProviderBasis.AddChild(0, KDObjectTyp.Adresse, adr.Nummer), KDObjectTyp.Vertrag, vertrag.VertragsID)
+
+        ' As the search of KDMain shows a customer: its tree is built in the background.
+        Dim main = KDMain.Create()
+        main.Show()
+        main.ShowAdresse(adr)
+        Dim baum = Finde(Of TreeView)(main)
+        Dim texte As New List(Of String)
+        Dim bis = Now.AddSeconds(30)
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+            texte.Clear()
+            Sammeln(baum.Nodes, texte)
+        Loop Until texte.Contains("Vertrag Gold") OrElse Now > bis
+        Assert.Contains("Vertrag Gold", texte)
+    End Sub
+
+    Private Shared Sub Sammeln(nodes As TreeNodeCollection, texte As List(Of String))
+        For Each n As TreeNode In nodes
+            texte.Add(n.Text)
+            Sammeln(n.Nodes, texte)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub EineFälligeAnlageStehtImStapel()
         Dim fällig = AnlageMitFälligkeit("Stapel Fällig", New KDFälligkeit With {.Bezeichnung = "Wartung", .Fälligkeit = #10/1/2025#, .Intervall = 5, .Wartung = True})
         Dim später = AnlageMitFälligkeit("Stapel Später", New KDFälligkeit With {.Bezeichnung = "Wartung", .Fälligkeit = #10/1/2099#, .Intervall = 5, .Wartung = True})

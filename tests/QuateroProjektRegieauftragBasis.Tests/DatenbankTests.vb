@@ -85,7 +85,6 @@ Public Class DatenbankTests
 
     <Fact>
     Public Sub HauswaehrungAusVorgabenUndUmrechnungUeberFaktorEUR()
-        SqlConnect.RunSql("INSERT INTO Währungen (WKZID, WKZ, FaktorEUR, DINWKZ) VALUES (1, '€', 1, 'EUR')")
         SqlConnect.RunSql("INSERT INTO Währungen (WKZID, WKZ, FaktorEUR, DINWKZ) VALUES (2, 'Fr', 0.95, 'CHF')")
         Vorgaben.VorgabeInt.SaveVorgabewert("Hauswaehrung", 2, 1)
         Assert.Equal("CHF", Waehrung.GetHauswaehrung().DINWKZ)

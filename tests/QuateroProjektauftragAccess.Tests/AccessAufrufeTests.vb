@@ -90,7 +90,6 @@ Public Class AccessAufrufeTests
 
     <Fact>
     Public Sub AREBFormulaIsEvaluatedWithItsNumbersAsDecimals()
-        SqlConnect.RunSql("INSERT INTO Anreden (Anrede) VALUES ('Herr')")
         ' Integer division would give 3; the first number is made a decimal.
         Assert.Equal(3.5, New AccessAufrufe().EvalREBFormel("7/2"))
     End Sub
