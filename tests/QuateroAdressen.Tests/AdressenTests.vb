@@ -201,4 +201,39 @@ Public Class AdressenTests
             frm.Close()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub OutlookExportSchreibtDieAdresseNachDerFeldzuordnung()
+        Dim adr As New Adresse With {.Gruppe = AdrGruppe.Kunde}
+        Assert.True(adr.AnlegenLeerSatz())
+        adr.SuchName = "Outlook Otto"
+        adr.Name1 = "Otto"
+        adr.Ort = "Kiel"
+        adr.Speichern()
+        Dim ordner = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "Outlook", "Kontakte")
+        Dim kontakt = Function() If(IO.Directory.Exists(ordner), IO.Directory.GetFiles(ordner).Select(Function(f) IO.File.ReadAllLines(f)).
+                                        FirstOrDefault(Function(z) z.Contains("Department=KdNr: " & adr.Nummer)), Nothing)
+        ' The question before exporting every address of the group is answered yes.
+        Dim uhr As New Timer With {.Interval = 50}
+        AddHandler uhr.Tick, Sub()
+                                 Dim box = Application.OpenForms.OfType(Of Quatero.Basis.Forms.EvrovanMsgBox)().FirstOrDefault(Function(f) f.Visible)
+                                 If box IsNot Nothing Then CType(Feld(box, "btnJa"), Button).PerformClick()
+                             End Sub
+        uhr.Start()
+        Dim frm As New AdrOutlookExport
+        Try
+            frm.Show()
+            Warten()
+            ' The field map of a fresh installation: each field of the address batch.
+            Assert.Equal(25, CType(Feld(frm, "GridOutlookFelder"), DataGridView).Rows.Count)
+            CType(Feld(frm, "btnStart"), Button).PerformClick()
+            Dim bis = Now.AddSeconds(30)
+            While kontakt() Is Nothing AndAlso Now < bis : Warten() : End While
+        Finally
+            uhr.Dispose()
+            frm.Close()
+        End Try
+        Assert.Contains("LastName=Otto", kontakt())
+        Assert.Contains("BusinessAddressCity=Kiel", kontakt())
+    End Sub
 End Class
