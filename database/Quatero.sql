@@ -10779,3 +10779,154 @@ INSERT INTO [Währungen] (WKZID, WKZ, FaktorEUR, DINWKZ) VALUES (1, 'EUR', 1, 'E
 INSERT INTO Anreden (Anrede, Briefanrede) VALUES (N'Herr', N'Sehr geehrter Herr'), (N'Frau', N'Sehr geehrte Frau'),
     (N'Firma', N'Sehr geehrte Damen und Herren')
 GO
+
+-- Customer service (006, 014): checklists (templates, their objects and locations, base texts), the
+-- individual checklists of a plant with their positions and locations, hyperlinks of a tree node, the
+-- measurement head of a measurement node and the measurement columns per plant macro, fuels, and the
+-- due-date intervals of the settings page (one row per interval code of KDFälligkeit).
+CREATE TABLE KD_ChecklistenKopf ([CheckListenID] int NOT NULL PRIMARY KEY, [Bezeichnung] nvarchar(80) NULL)
+GO
+CREATE TABLE KD_CheckListenObjekte (
+    [CheckListenObjektID] int NOT NULL PRIMARY KEY, [CheckListenID] int NOT NULL, [CheckListenBasisID] int NULL,
+    [ZeilenNr] int NULL, [Bezeichnung] nvarchar(255) NULL)
+GO
+CREATE TABLE KD_CheckListenStandorte (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [ChecklistenObjektID] int NOT NULL, [ZeilenNr] int NULL, [Bezeichnung] nvarchar(50) NULL)
+GO
+CREATE TABLE KD_CheckListenBasis ([CheckListenID] int NOT NULL PRIMARY KEY, [Bezeichnung] nvarchar(255) NULL)
+GO
+CREATE TABLE KD_CheckListenBasisTexte (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [ChecklistenID] int NOT NULL, [ZeilenNr] int NULL, [Text] nvarchar(max) NULL)
+GO
+CREATE TABLE KD_IndiChecklistenKopf ([CheckListenID] int NOT NULL PRIMARY KEY, [Bezeichnung] nvarchar(80) NULL)
+GO
+CREATE TABLE KD_IndiChecklistenStandorte (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [KopfID] int NOT NULL, [ZeilenNr] int NULL, [Bezeichnung] nvarchar(50) NULL)
+GO
+CREATE TABLE KD_IndiChecklistenPositionen (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [KopfID] int NOT NULL, [ZeilenNr] int NULL, [ArtikelIdent] int NULL,
+    [HKZ] nvarchar(4) NULL, [BestellNummer] nvarchar(15) NULL, [Menge] float NULL)
+GO
+CREATE TABLE KD_Hyperlinks (
+    [LinkID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [BaumID] int NOT NULL, [Bezeichnung] nvarchar(30) NULL, [Hyperlink] nvarchar(160) NULL)
+GO
+CREATE TABLE KD_MeßwerteKopf (
+    [MeßwerteKopfID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [BaumID] int NOT NULL, [Gesperrt] bit NOT NULL DEFAULT (0))
+GO
+-- The columns of KD_Meßwerte in the order that the measurement import numbers them (KDMesswerteProvider).
+CREATE TABLE KD_MeßwerteSpalten (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [SpaltenNr] int NOT NULL, [SpaltenName] nvarchar(50) NOT NULL, [Bezeichnung] nvarchar(50) NULL)
+GO
+INSERT INTO KD_MeßwerteSpalten (SpaltenNr, SpaltenName, Bezeichnung) VALUES (1, N'Datum', N'Datum'), (2, N'Brennstoff', N'Brennstoff'),
+    (3, N'Abgastemperatur', N'Abgastemperatur'), (4, N'Raumtemperatur', N'Raumtemperatur'), (5, N'Kohlendioxyd', N'Kohlendioxyd'),
+    (6, N'Sauerstoff', N'Sauerstoff'), (7, N'Rußzahl', N'Rußzahl'), (8, N'Kohlenmonoxyd', N'Kohlenmonoxyd'),
+    (9, N'Stickstoffmonoxyd', N'Stickstoffmonoxyd'), (10, N'Abgasverlust', N'Abgasverlust'), (11, N'Wirkungsgrad', N'Wirkungsgrad'),
+    (12, N'Bemerkung', N'Bemerkung'), (13, N'Feld13', N'Feld13'), (14, N'Feld14', N'Feld14'), (15, N'Feld15', N'Feld15'),
+    (16, N'Feld16', N'Feld16'), (17, N'Feld17', N'Feld17'), (18, N'Feld18', N'Feld18'), (19, N'Feld19', N'Feld19'),
+    (20, N'Feld20', N'Feld20'), (21, N'Feld21', N'Feld21'), (22, N'Feld22', N'Feld22'), (23, N'Feld23', N'Feld23'), (24, N'Feld24', N'Feld24')
+GO
+CREATE TABLE KD_MeßwerteSpaltenMakros (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [MakroID] int NOT NULL, [SpaltenNr] int NOT NULL, [Visible] bit NOT NULL DEFAULT (1))
+GO
+CREATE TABLE Brennstoffe (
+    [Nummer] int NOT NULL PRIMARY KEY, [Bezeichnung] nvarchar(50) NULL, [A1] float NULL, [A2] float NULL, [B] float NULL)
+GO
+CREATE TABLE KD_FälligkeitenIntervalle (
+    [Nummer] int NOT NULL PRIMARY KEY, [Intervall] nvarchar(30) NOT NULL, [Sichtbar] bit NOT NULL DEFAULT (1), [SortID] int NULL)
+GO
+INSERT INTO KD_FälligkeitenIntervalle (Nummer, Intervall, SortID) VALUES (1, N'wöchentlich', 1), (2, N'monatlich', 2),
+    (3, N'quartalsweise', 3), (4, N'halbjährlich', 4), (5, N'jährlich', 5), (6, N'unregelmäßig', 6), (7, N'5 jährlich', 7),
+    (8, N'2 jährlich', 8), (9, N'3 jährlich', 9), (10, N'6 jährlich', 10), (11, N'6 wöchentlich', 11), (12, N'10 jährlich', 12),
+    (13, N'2 wöchentlich', 13), (14, N'3 wöchentlich', 14), (15, N'5 wöchentlich', 15), (16, N'7 wöchentlich', 16),
+    (17, N'9 wöchentlich', 17), (18, N'10 wöchentlich', 18), (19, N'11 wöchentlich', 19), (20, N'2 monatlich', 20),
+    (21, N'4 monatlich', 21), (22, N'5 monatlich', 22), (23, N'7 monatlich', 23), (24, N'8 monatlich', 24), (25, N'9 monatlich', 25),
+    (26, N'10 monatlich', 26), (27, N'11 monatlich', 27), (28, N'15 monatlich', 28), (29, N'18 monatlich', 29), (30, N'4 jährlich', 30),
+    (31, N'7 jährlich', 31), (32, N'8 jährlich', 32), (33, N'9 jährlich', 33), (34, N'4 wöchentlich', 34), (35, N'8 wöchentlich', 35),
+    (36, N'12 wöchentlich', 36)
+GO
+
+-- The cost centre of an order (clsProjektauftrag.Kostenstelle, the print engine's order data).
+CREATE TABLE Auftrag_Kostenstellen ([AuftragNr] nvarchar(20) NOT NULL PRIMARY KEY, [Kostenstelle] nvarchar(50) NULL)
+GO
+-- 102 BestellungAnlegen.ArtikelZusammenFassen: the merged selection, staged as BestellElementeAuswahl is.
+CREATE TABLE BestellElementeAuswahlTMP (
+    [ProgID] nvarchar(255) NOT NULL, [Sort] nvarchar(255) NOT NULL, [MatchCode] nvarchar(255) NULL,
+    [ArtikelNummer] nvarchar(255) NULL, [HKZ] nvarchar(255) NULL, [Bezeichnung] nvarchar(255) NULL,
+    [BestellNummer] nvarchar(255) NULL, [Text1] nvarchar(255) NULL, [Text2] nvarchar(255) NULL,
+    [Text3] nvarchar(255) NULL, [Langtext] nvarchar(max) NULL, [Ek] float NULL, [Vk1] float NULL,
+    [Vk2] float NULL, [Multi] float NULL, [Rabatt] float NULL, [Stueck] float NULL, [LohnMinuten] float NULL,
+    [Kennziffer] nvarchar(255) NULL, [VonPos] int NULL, [BisPos] int NULL, [Paket] nvarchar(255) NULL,
+    [Kopieren] bit NOT NULL DEFAULT 0, [Gedruckt] bit NOT NULL DEFAULT 0, [Verarbeitet] bit NOT NULL DEFAULT 0,
+    [Mwst] nvarchar(255) NULL, [Ware_Gekommen] bit NOT NULL DEFAULT 0, [MengenEinheit] nvarchar(255) NULL,
+    [LieferMenge] float NULL, [LieferDatum] float NULL, [PreisPer] smallint NULL, [Stueck_Bestellt] float NULL,
+    [Bestellen] bit NOT NULL DEFAULT 0, [ArtikelIdent] int NULL, [Geliefert] bit NULL,
+    [AlternativeArtikelNr] nvarchar(255) NULL, [Bestellt] bit NOT NULL DEFAULT 0,
+    [PosAusProjekt] nvarchar(255) NULL, [PositionsNummer] nvarchar(255) NULL, [OK] bit NOT NULL DEFAULT 0,
+    [LagerMenge] float NULL, [ProjektEKVerwenden] bit NOT NULL DEFAULT 0, [UPosLfdZaehler] int NULL,
+    PRIMARY KEY ([ProgID], [Sort]))
+GO
+-- Debtors' and creditors' invoice selections of a computer (047 GetDebitoren_OPListeLeer gives the empty
+-- open-item list in this layout); with DebiVerw_Filter and Fibu_Export_AusgangskorbDetail, which only the
+-- reset of 068's FiBuUmstellung empties, they hold no more than its callers name.
+CREATE TABLE DebiVerw_Temp_RechnungAuswahl (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] nvarchar(100) NULL, [RechNr] nvarchar(255) NULL, [KdNr] int NULL,
+    [KdName] nvarchar(255) NULL, [VorgNr] nvarchar(255) NULL, [RechBetrag] decimal(18, 2) NULL, [OPBetrag] decimal(18, 2) NULL)
+GO
+CREATE TABLE KrediVerw_Temp_RechnungAuswahl (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] nvarchar(100) NULL, [RechNr] nvarchar(255) NULL, [LiefNr] int NULL)
+GO
+CREATE TABLE DebiVerw_Filter ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] nvarchar(100) NULL)
+GO
+CREATE TABLE Fibu_Export_AusgangskorbDetail ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY)
+GO
+
+-- Crews of the time recording (002 ZeitErfKonfKolonnenAnlegen: KolonneArt 1; a crew's TomTom ID is its
+-- negative number).
+CREATE TABLE Kolonnen_Definition (
+    [KolonneID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [KolonneName] nvarchar(255) NULL, [KolonneArt] int NULL, [TomTomID] int NULL)
+GO
+-- 023 StapelVerarbeitung: the customer order of a batch print per program instance.
+CREATE TABLE KleinteilStapelDruck (
+    [ProgId] nvarchar(255) NOT NULL, [Sort] int NOT NULL, [KundenNummer] int NULL, [Gruppe] int NULL, [SortOrg] int NULL,
+    PRIMARY KEY ([ProgId], [Sort]))
+GO
+-- 059 mobile time recording: the projects released to a fitter, and the cost centres offered in real time.
+CREATE TABLE MZeiterfVerProj ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Nummer] nvarchar(50) NOT NULL, [MonteurNr] nvarchar(50) NOT NULL)
+GO
+CREATE TABLE MZeitKostenstellen ([KostenStelle] nvarchar(50) NOT NULL PRIMARY KEY, [Rang] int NULL)
+GO
+-- 068 AuAnStatus: the states of the order intake.
+CREATE TABLE KT_AuftragsAnnahmeStatus ([StatusID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Nummer] int NULL, [Bezeichnung] nvarchar(255) NULL)
+GO
+-- 023 PDA_LINK: what of the master data (Art: addresses, articles, staff, texts; intKey/strKey) goes to
+-- which mobile device (PDA_Nummer).
+CREATE TABLE PDA_Link (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [PDA_Nummer] int NOT NULL, [intKey] int NULL, [AdrGruppe] int NULL,
+    [strKey] nvarchar(50) NULL, [Art] nvarchar(1) NULL, [DatenAufPDA] bit NOT NULL DEFAULT (0))
+GO
+
+-- Price comparisons (103's customer information tree: a customer's comparisons, their bidders and the
+-- positions with a bidder's price; 022 writes the elements and bidder prices from an order's positions).
+ALTER TABLE PreisSpiegelKopf ADD [Bezeichnung] nvarchar(255) NULL, [ErfassungsDatum] datetime NULL
+GO
+CREATE TABLE PreisSpiegelElemente (
+    [KopfNummer] nvarchar(20) NOT NULL, [LaufendeNummer] int NOT NULL, [MatchCode] nvarchar(50) NULL, [ArtikelNummer] nvarchar(15) NULL,
+    [HKZ] nvarchar(4) NULL, [Bezeichnung] nvarchar(max) NULL, [BestellNummer] nvarchar(15) NULL, [Text1] nvarchar(70) NULL,
+    [Text2] nvarchar(70) NULL, [Text3] nvarchar(70) NULL, [Langtext] nvarchar(max) NULL, [Ek] float NULL, [Vk1] float NULL,
+    [Vk2] float NULL, [Multi] float NULL, [Rabatt] float NULL, [Stueck] float NULL, [LohnMinuten] float NULL, [Kennziffer] nvarchar(2) NULL,
+    [VonPos] int NULL, [BisPos] int NULL, [Mwst] nvarchar(1) NULL, [MengenEinheit] nvarchar(10) NULL, [PreisPer] smallint NULL,
+    [RefNummer] int NULL, [ArtikelIdent] int NULL, [Sort] int NULL, [PosAusProjekt] nvarchar(10) NULL, [UnterPosAusProjekt] int NULL,
+    [ZeilenTyp] smallint NULL, [PositionsNummer] nvarchar(15) NULL, [Kennung] smallint NULL,
+    PRIMARY KEY ([KopfNummer], [LaufendeNummer]))
+GO
+CREATE TABLE PreisspiegelBieter (
+    [KopfNummer] nvarchar(20) NOT NULL, [BieterNummer] int NOT NULL, [GesamtPreis] float NULL, PRIMARY KEY ([KopfNummer], [BieterNummer]))
+GO
+CREATE TABLE PreisSpiegelBieterPreise (
+    [KopfNummer] nvarchar(20) NOT NULL, [BieterNummer] int NOT NULL, [LaufendeNummer] int NOT NULL, [Stueck] float NULL, [Preis] float NULL,
+    PRIMARY KEY ([KopfNummer], [BieterNummer], [LaufendeNummer]))
+GO
+-- The Word templates of the scheduler's appointment confirmations (101 tpDruckenBestaetigung, 068/101 settings).
+CREATE TABLE pm_TerminBestätigungsVorlagen (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] nvarchar(255) NULL, [WordVorlage] nvarchar(255) NULL)
+GO
