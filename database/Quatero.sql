@@ -10930,3 +10930,187 @@ GO
 CREATE TABLE pm_TerminBestätigungsVorlagen (
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] nvarchar(255) NULL, [WordVorlage] nvarchar(255) NULL)
 GO
+
+-- The rights of the rights window (049 frmZugriffRecht): one row per right of ZugriffRecht.ZurgriffsRechtTyp,
+-- described by its name.
+CREATE TABLE ZugriffsRechteBeschreibung (
+    [ID] int NOT NULL PRIMARY KEY, [Beschreibung] nvarchar(255) NULL, [Hilfetext] nvarchar(max) NULL, [SortID] int NULL,
+    [Anzeigen] bit NOT NULL DEFAULT (1))
+GO
+INSERT INTO ZugriffsRechteBeschreibung (ID, Beschreibung, SortID) VALUES (1, N'EKPreise ansehen', 1), (2, N'EKPreise bearbeiten', 2), (3, N'VKbearbeiten', 3), (4, N'Artikel öffnen', 4), (5, N'Kasse', 5), (8, N'Administration', 8),
+    (9, N'Zugriffrechte bearbeiten', 9), (10, N'Benutzer bearbeiten', 10), (11, N'Kasse Storno', 11), (12, N'Wärmebedarfsberechnung', 12), (13, N'Heizkörper Auslegung', 13), (14, N'Einrohr Auslegung', 14),
+    (15, N'Flächenauszug Fußbodenheizung', 15), (16, N'Rohrnetzberechnung Zweirohr', 16), (17, N'Brauchwasser Berechnung', 17), (18, N'Abwasser Berechnung', 18), (19, N'Adreß Kundendatei', 19), (20, N'Artikel Leistungstexte', 20),
+    (21, N'DataNorm', 21), (22, N'Zusatzmodul Kundendienst', 22), (23, N'MESS Schnittstelle', 23), (24, N'Rapport Regieaufträge', 24), (25, N'Energieberatung', 25), (26, N'Objektverwaltung Auftragsbearbeitung', 26),
+    (27, N'Planung Projektierung', 27), (28, N'GAEB Verarbeitung', 28), (29, N'Preisspiegel', 29), (30, N'Kalkulation Überschußrechnung', 30), (31, N'Kalkulation Deckungsbeitrag', 31), (32, N'Bestellung Bestellüberwachung', 32),
+    (33, N'Warenlogistik Lagerführung', 33), (34, N'Aufmaßerfassung', 34), (35, N'Objektüberwachung Baustellenfortschreibung', 35), (36, N'Statistik Objektüberwachung', 36), (37, N'Kreditoren', 37), (38, N'Debitoren', 38),
+    (39, N'Kassenbuch Zahlungsverkehr', 39), (40, N'Terminplaner', 40), (41, N'Personal ansehen', 41), (42, N'Barcode Verarbeitung', 42), (43, N'ProgrammeinstellungenÄndern', 43), (44, N'TabellenBearbeiten', 44),
+    (45, N'Menü Vorgabewerte', 45), (46, N'Auftragsbearbeitung Löschen', 46), (47, N'Regieaufträge Löschen', 47), (48, N'Kalkulation Prüfen', 48), (49, N'KontrollAufmaßErstellen', 49), (50, N'ArbeitszeitenPrüfen', 50),
+    (51, N'ArbeitszeitenAusdrucke', 51), (52, N'ArbeitszeitenErfassen', 52), (53, N'ArbeitszeitenAbschluss', 53), (54, N'Mareon Webserver Schnittstelle', 54), (55, N'EVROVANPocket', 55), (56, N'Notebook', 56),
+    (57, N'FormularGestaltung', 57), (58, N'Profit Info Zentrum', 58), (59, N'ELO Archivierung', 59), (60, N'Zeiterfassung Neu', 60), (61, N'Adreß Kundendatei bearbeiten', 61), (62, N'RechnungBearbeitungssperreAufheben', 62),
+    (63, N'Mahnwesen', 63), (64, N'FIBU', 64), (65, N'ABAonline', 65), (66, N'Schnittstellen', 66), (67, N'TomTom', 67), (68, N'TomTomFahrzeuge', 68),
+    (69, N'AdressenStapelButton', 69), (70, N'Dashboard', 70), (71, N'KIS', 71), (72, N'TerminplanerTermineVerändern', 72), (73, N'AdressenOutlookExport', 73), (74, N'AbfrageWizard', 74),
+    (75, N'Docbox', 75), (76, N'ZUGFeRD', 76), (80, N'Kreditoren ZahlungGesperrt Setzen', 80), (81, N'Kreditoren ZahlungGesperrt Entfernen', 81), (82, N'Werkzeugverwaltung', 82), (83, N'ChefKnopf', 83),
+    (84, N'MobZEGeraete', 84), (85, N'MobZEAdmintool', 85), (95, N'Artikel Bearbeiten', 95), (96, N'Kundendienst Bearbeiten', 96), (97, N'RechnungLöschen', 97)
+GO
+-- The post-calculation results per order, status and program instance that the print engine's cost
+-- reports read (092 clsK_DatenProvider, clsAuftragGesamtDaten); what fills them is in no file, so a
+-- report shows no target values.
+CREATE TABLE SNK_Auftrag_Ergebnis_Projekt (
+    [ProgID] nvarchar(255) NOT NULL, [AuftragNr] nvarchar(20) NOT NULL, [Status] int NOT NULL, [MengeAusAufmass] bit NULL,
+    [SumNetto_Lohn] float NULL, [SumNetto_Material] float NULL, [SumNetto_Sonder] float NULL,
+    [SumZuschlag_Lohn] float NULL, [SumZuschlag_Material] float NULL, [SumZuschlag_Sonder] float NULL,
+    [SumAufschlag_Lohn] float NULL, [SumAufschlag_Material] float NULL, [SumAufschlag_Sonder] float NULL,
+    [SumAbschlag_Lohn] float NULL, [SumAbschlag_Material] float NULL, [SumAbschlag_Sonder] float NULL,
+    [SumAnzahlLohnMinuten] float NULL, [SumAnzahlLohnStd] float NULL, [SumLeih_Netto] float NULL, [SumLeih_Brutto] float NULL,
+    [SumLeih_Zuschlag] float NULL, [SumLeih_Aufschlag] float NULL, [SumLeih_Abschlag] float NULL)
+GO
+CREATE TABLE SNK_Auftrag_Ergebnis_VK_Projekt (
+    [ProgID] nvarchar(255) NOT NULL, [AuftragNr] nvarchar(20) NOT NULL, [Status] int NOT NULL, [MengeAusAufmass] bit NULL,
+    [SumNetto_Lohn] float NULL, [SumNetto_Material] float NULL, [SumNetto_Sonder] float NULL,
+    [SumZuschlag_Lohn] float NULL, [SumZuschlag_Material] float NULL, [SumZuschlag_Sonder] float NULL,
+    [SumAufschlag_Lohn] float NULL, [SumAufschlag_Material] float NULL, [SumAufschlag_Sonder] float NULL,
+    [SumAbschlag_Lohn] float NULL, [SumAbschlag_Material] float NULL, [SumAbschlag_Sonder] float NULL,
+    [SumAnzahlLohnMinuten] float NULL, [SumAnzahlLohnStd] float NULL, [SumLeih_Netto] float NULL, [SumLeih_Brutto] float NULL,
+    [SumLeih_Zuschlag] float NULL, [SumLeih_Aufschlag] float NULL, [SumLeih_Abschlag] float NULL)
+GO
+-- 022: the protocol of logged SQL commands (SQLCommandProtokolliert) and the parameters handed to a
+-- program instance (cls_UEbergabeKlassen.ProgID).
+CREATE TABLE TMPDruck_Debug ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Beschreibung] nvarchar(max) NULL)
+GO
+CREATE TABLE TmpProgParameter (
+    [ProgID] nvarchar(255) NOT NULL, [ParaName] nvarchar(255) NOT NULL, [ParaWert] nvarchar(max) NULL, PRIMARY KEY ([ProgID], [ParaName]))
+GO
+-- 093 ÜberweisungDruckerProvider: the transfer slips of a program instance for the print engine.
+CREATE TABLE TMPUeberweisungstraeger (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProgID] nvarchar(255) NOT NULL, [Konto_Auftraggeber] nvarchar(255) NULL,
+    [KontoNr_Auftraggeber] nvarchar(50) NULL, [Kreditinstitut_Auftraggeber] nvarchar(255) NULL, [IBAN_Auftraggeber] nvarchar(34) NULL,
+    [BIC_Auftraggeber] nvarchar(11) NULL, [Verwendung1] nvarchar(255) NULL, [Verwendung2] nvarchar(255) NULL, [Betrag] float NULL,
+    [Währung] nvarchar(10) NULL, [Empfänger] nvarchar(255) NULL, [BLZ_Empfänger] nvarchar(20) NULL, [Konto_Empfänger] nvarchar(50) NULL,
+    [Bank_Empfänger] nvarchar(255) NULL, [IBAN_Empfänger] nvarchar(34) NULL, [BIC_Empfänger] nvarchar(11) NULL, [Herkunft] nvarchar(50) NULL,
+    [AdrGruppe] int NULL, [AdrNummer] int NULL, [RechnungsBetrag] float NULL, [SkontoBetrag] float NULL, [RechNr] nvarchar(255) NULL,
+    [UBSCodezeile] nvarchar(255) NULL, [UBSCodezeileLang] nvarchar(255) NULL)
+GO
+-- Word templates of the customer service's letters (068 KDWord, 006 quick print and Word batch).
+CREATE TABLE WordApp_Dokumente (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] nvarchar(255) NULL, [WordVorlage] nvarchar(255) NULL, [ZeilenNr] int NULL)
+GO
+-- Time recording (002): the fitters active in the lists, and the wage types of the Lexware payroll export.
+CREATE TABLE ZeitErf_MonteureAktiv ([AdrNummer] int NOT NULL PRIMARY KEY, [Aktiviert] bit NOT NULL DEFAULT (1))
+GO
+CREATE TABLE zf_lohnarten_lexware ([Lohnartnummer] int NOT NULL PRIMARY KEY, [Bezeichnung] nvarchar(255) NULL, [Zuschlag] float NULL)
+GO
+
+-- Order print (092 clsProjektauftragDatenProvider through LoadAuftragZusatzText): an order's GAEB
+-- additional texts by kind (Zusatztext, RIB Vorspann/Nachspann); the dunning letters' texts per form and
+-- dunning level (092 evrovanMahnungDatenprovider, ufrmMahnungVorSchlusstexte); the heights of a form's
+-- line kinds (092 clsDruckRestplatz).
+CREATE TABLE Auftrag_GAEB_ZusText (
+    [AuftragNr] nvarchar(20) NOT NULL, [TextArt] int NOT NULL, [LfdNr] int NOT NULL, [ZusText] nvarchar(max) NULL,
+    PRIMARY KEY ([AuftragNr], [TextArt], [LfdNr]))
+GO
+CREATE TABLE Auftrag_Formular_Mahnung (
+    [FormNummer] int NOT NULL, [FormStatus] int NOT NULL, [Mahnstufe] int NOT NULL, [Überschrift] nvarchar(255) NULL,
+    [Vortext] nvarchar(max) NULL, [Schlusstext] nvarchar(max) NULL, PRIMARY KEY ([FormNummer], [FormStatus], [Mahnstufe]))
+GO
+CREATE TABLE Druck_FormularZeilenarten (
+    [Formatdatei] nvarchar(255) NOT NULL, [Zeilenart] int NOT NULL, [Hoehe] float NULL, PRIMARY KEY ([Formatdatei], [Zeilenart]))
+GO
+-- The RALDEREL sub-positions' adapter (022 Auftrag_Pos_RALDERELPos_UPos_2) reads a new row back under this name.
+CREATE VIEW Auftrag_Pos_VDMAP AS SELECT * FROM Auftrag_Pos_RALDERELPos_UPos_2
+GO
+-- 047's open-item print: the credit notes booked on an invoice, summed.
+CREATE VIEW DebiVerwVerbuchteGutschriftenView AS
+    SELECT RechNr, SUM(Betrag) AS VerrechneteGutschriften FROM DebiVerw_VerbuchteGutschriften GROUP BY RechNr
+GO
+-- 068 Konto_berwBuchtexte: the standard booking texts.
+CREATE TABLE BuchungsTexte (
+    [Nummer] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Text] nvarchar(255) NULL, [Ust_Satz] float NULL, [Gegenkonto] nvarchar(50) NULL)
+GO
+-- 071 AdrVorgabeKalkulationGruppen: the calculation groups of addresses.
+CREATE TABLE AdrKalkulationsGruppenDefinition (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] nvarchar(255) NULL, [Faktor] float NULL, [Art] int NULL)
+GO
+-- Articles (004, 087, 023): picture types, the Excel import's field assignments, the export definitions,
+-- synonyms of the search, article marks, the Datanorm reader's errors, the travel zones' articles, the
+-- fitters' article macros, the print batch, the features chosen for the statistics, the search's kept
+-- hits and sub-positions per program instance, and the tables an article copy takes along (its price
+-- history and dimension texts).
+IF OBJECT_ID(N'dbo.Artikel_BildTypen') IS NULL
+CREATE TABLE Artikel_BildTypen ([Id] int NOT NULL PRIMARY KEY, [BildTyp] nvarchar(50) NULL)
+GO
+IF OBJECT_ID(N'dbo.Artikel_ExcelMitZuweisung') IS NULL
+CREATE TABLE Artikel_ExcelMitZuweisung (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [ImportTyp] int NOT NULL, [Bezeichnung] nvarchar(255) NULL, [ExcelBez] nvarchar(255) NULL,
+    [ExcelSpalte] int NULL, [ArtikelBez] nvarchar(255) NULL, [Typ] nvarchar(50) NULL, [Laenge] int NULL)
+GO
+IF OBJECT_ID(N'dbo.Artikel_ExportKopf') IS NULL
+CREATE TABLE Artikel_ExportKopf (
+    [Nummer] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] nvarchar(255) NULL, [Art] nvarchar(50) NULL, [Trennzeichen] nvarchar(5) NULL)
+GO
+IF OBJECT_ID(N'dbo.Artikel_ExportFelder') IS NULL
+CREATE TABLE Artikel_ExportFelder (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [ExportNummer] int NOT NULL, [FeldName] nvarchar(255) NULL, [Exportieren] bit NOT NULL DEFAULT (1))
+GO
+IF OBJECT_ID(N'dbo.Artikel_Synonyme') IS NULL
+CREATE TABLE Artikel_Synonyme ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Orginal] nvarchar(255) NULL, [Synonym] nvarchar(255) NULL)
+GO
+IF OBJECT_ID(N'dbo.ArtikelKennung') IS NULL
+CREATE TABLE ArtikelKennung ([Nummer] int NOT NULL PRIMARY KEY, [Bezeichnung] nvarchar(255) NULL)
+GO
+IF OBJECT_ID(N'dbo.EinleseFehler') IS NULL
+CREATE TABLE EinleseFehler ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Fehlerbeschreibung] nvarchar(max) NULL)
+GO
+IF OBJECT_ID(N'dbo.FahrtZone_Elemente') IS NULL
+CREATE TABLE FahrtZone_Elemente (
+    [KopfNummer] int NOT NULL, [LfdNr] int NOT NULL, [HKZ] nvarchar(4) NULL, [BestellNr] nvarchar(15) NULL, PRIMARY KEY ([KopfNummer], [LfdNr]))
+GO
+IF OBJECT_ID(N'dbo.Personal_Makros') IS NULL
+CREATE TABLE Personal_Makros (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [PersonalNummer] int NOT NULL, [Bezeichnung] nvarchar(255) NULL, [Makronummer] int NULL)
+GO
+IF OBJECT_ID(N'dbo.Util_Druckstapel') IS NULL
+CREATE TABLE Util_Druckstapel (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProgID] nvarchar(255) NOT NULL, [Progteil] int NOT NULL, [Schlüssel] int NOT NULL, [Menge] float NULL)
+GO
+IF OBJECT_ID(N'dbo.Artikel_Merkmale_Für_Auswertung') IS NULL
+CREATE TABLE Artikel_Merkmale_Für_Auswertung ([ProgID] nvarchar(255) NOT NULL, [KopfID] int NOT NULL, PRIMARY KEY ([ProgID], [KopfID]))
+GO
+IF OBJECT_ID(N'dbo.Artikel_GefundenMerken') IS NULL
+CREATE TABLE Artikel_GefundenMerken ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProgId] nvarchar(255) NOT NULL)
+GO
+IF OBJECT_ID(N'dbo.ArtikelUGS_UnterPOs') IS NULL
+CREATE TABLE ArtikelUGS_UnterPOs ([ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProgId] nvarchar(255) NOT NULL)
+GO
+IF OBJECT_ID(N'dbo.ArtikelVkHistory') IS NULL
+CREATE TABLE ArtikelVkHistory ([PK] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [ArtikelIdent] int NOT NULL)
+GO
+IF OBJECT_ID(N'dbo.ArtikelDimensionstexte') IS NULL
+CREATE TABLE ArtikelDimensionstexte (
+    [HKZ] nvarchar(4) NOT NULL, [ArtikelNummer] nvarchar(15) NOT NULL, [LangTextNummer] int NULL, PRIMARY KEY ([HKZ], [ArtikelNummer]))
+GO
+
+-- What of the master data goes to a mobile device (023 shopping cart export, 097's cart windows): the rows
+-- of PDA_Link per device with the data they name (K customers, P staff, A articles, T text blocks).
+CREATE VIEW Adressen_Mobile_View AS
+    SELECT l.ID, l.PDA_Nummer, l.DatenAufPDA, l.intKey, a.Nummer, a.Gruppe, a.SuchName AS Suchname, a.Anrede, a.Name1, a.Name2, a.zuHänden,
+        a.Straße, a.Land, a.PLZ, a.Ort, a.Telefon, a.Fax, a.Handy, a.eMail, b.Ampelfarbe
+    FROM PDA_Link l INNER JOIN Adressen a ON a.Nummer = l.intKey AND a.Gruppe = 1
+    LEFT JOIN Bonitätsgruppen b ON b.Stufe = a.Bonität
+    WHERE l.Art = 'K'
+GO
+CREATE VIEW Personal_Mobile_View AS
+    SELECT l.ID, l.PDA_Nummer, l.DatenAufPDA, l.intKey, a.Nummer, a.Gruppe, a.Name1, a.Name2, a.zuHänden, a.Straße, a.PLZ, a.Ort
+    FROM PDA_Link l INNER JOIN Adressen a ON a.Nummer = l.intKey AND a.Gruppe = 4
+    WHERE l.Art = 'P'
+GO
+CREATE VIEW Artikel_Mobile_View AS
+    SELECT l.ID, l.PDA_Nummer, l.DatenAufPDA, l.intKey, r.Nummer, r.HKZ, r.BestellNr, r.ArtikelNummer, r.Text1, r.Text2, r.Text3,
+        r.Brutto, r.MengenEinheit AS Mengeneinheit, r.Kennung
+    FROM PDA_Link l INNER JOIN Artikel r ON r.Nummer = l.intKey
+    WHERE l.Art = 'A'
+GO
+CREATE VIEW Textbausteine_Mobile_View AS
+    SELECT l.ID, l.PDA_Nummer, l.DatenAufPDA, l.intKey, t.Nummer, t.Kuerzel, t.Bezeichnung, t.Text
+    FROM PDA_Link l INNER JOIN TextBausteine t ON t.Nummer = l.intKey
+    WHERE l.Art = 'T'
+GO

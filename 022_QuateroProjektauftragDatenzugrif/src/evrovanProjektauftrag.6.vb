@@ -502,7 +502,7 @@ L1:
         If AufmassKopieren Then
             C.Add(New evrovanProjektauftragTabelle("Auftrag_Aufmaß", "Aufmass_AuftragNr"))
             C.Add(New evrovanProjektauftragTabelle("Auftrag_Aufmaß_Mengen", "Aufmaß_Mengen_AuftragNr", New String() {"Position_LfdZaehler"}))
-            C.Add(New evrovanProjektauftragTabelle("Auftrag_Aufmaß_Mengen_Details", "AuftragNr", New String() {"LfdZaehler"}))
+            C.Add(New evrovanProjektauftragTabelle("Auftrag_Aufmass_Mengen_Details", "AuftragNr", New String() {"LfdZaehler"}))
             C.Add(New evrovanProjektauftragTabelle("Auftrag_Pos_AufmassApp_Link", "AuftragNr", New String() {"LfdZaehler"}))
         End If
         If KostenüberwachungKopieren Then

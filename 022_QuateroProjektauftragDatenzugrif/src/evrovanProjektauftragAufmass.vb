@@ -69,7 +69,7 @@ Public Class evrovanProjektauftragAufmass
         CMD.Connection = C
         CMD.Parameters.AddWithValue("@AuftragNr", If(AuftragNr, ""))
         CMD.Parameters.AddWithValue("@BlattNr", If(BlattNr, ""))
-        CMD.CommandText = "DELETE FROM Auftrag_Aufmaß_Mengen_Details WHERE AuftragNr=@AuftragNr AND (BlattNr=@BlattNr OR ''=@BlattNr)"
+        CMD.CommandText = "DELETE FROM Auftrag_Aufmass_Mengen_Details WHERE AuftragNr=@AuftragNr AND (BlattNr=@BlattNr OR ''=@BlattNr)"
         CMD.ExecuteNonQuery()
         CMD.CommandText = "DELETE FROM Auftrag_Aufmaß_Mengen WHERE Aufmaß_Mengen_AuftragNr=@AuftragNr AND (BlattNr=@BlattNr OR ''=@BlattNr)"
         CMD.ExecuteNonQuery()
