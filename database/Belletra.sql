@@ -232,7 +232,7 @@ CREATE TABLE [dbo].[Adressen] (
     [Verlagsauslieferung] VARCHAR(MAX) NULL,
     [Unsere Kundennummer] VARCHAR(MAX) NULL,
     [Kontaktperson] VARCHAR(MAX) NULL,
-    [BAG] SMALLINT NULL,
+    [BAG] SMALLINT NULL DEFAULT (0),
     [VersandArt] VARCHAR(MAX) NULL,
     [Bestell_Verlagsauslieferung] BIT NULL,
     [Franko ab] MONEY NULL,
@@ -300,7 +300,7 @@ CREATE TABLE [dbo].[Adressen] (
     [DSGVO_Vom] DATETIME NULL,
     [LieferscheinKopien] INT NULL,
     [FakturaTyp] INT NULL,
-    [BeiRechnungImmerPdfErstellen] INT NULL,
+    [BeiRechnungImmerPdfErstellen] INT NULL DEFAULT (1),
     [VKPreisgruppe] INT NULL,
     [VKPreisgruppenTyp] INT NULL,
     [GLN] NVARCHAR(MAX) NULL,
@@ -3055,4 +3055,296 @@ BEGIN
                  OR (@SuchFelderOption >= 1 AND ISNULL(a.Name1, N'') LIKE @SuchBegriff3) OR (@SuchFelderOption = 2 AND ISNULL(a.Name2, N'') LIKE @SuchBegriff3))) x
     ORDER BY x.Nummer
 END
+GO
+
+-- ===== issue 20: tables, columns and first rows that the LiBraS jobs read =====
+-- Bonitätsgruppen: the credit-rating levels of an address (020 AdrDetailsBonitaetsgruppen edits
+-- them, the account page's combo and 040's BonitätPictureBox show them; Sperren blocks the address).
+IF OBJECT_ID(N'Bonitätsgruppen') IS NULL
+CREATE TABLE [dbo].[Bonitätsgruppen] (
+    [Stufe] INT NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(50) NULL, [Ampelfarbe] INT NULL, [Sperren] BIT NOT NULL DEFAULT (0))
+GO
+-- AdressenBAG: the book-trade associations a supplier can belong to (056 tblAdressenBAG, 020's
+-- supplier page; Adressen.BAG holds the Nummer).
+IF OBJECT_ID(N'AdressenBAG') IS NULL
+CREATE TABLE [dbo].[AdressenBAG] (
+    [Nummer] INT NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(100) NULL, [Kuerzel] NVARCHAR(20) NULL, [Adressatentyp] NVARCHAR(50) NULL)
+GO
+-- ZugriffsRechte: the access rights of the program's users (049 ZugriffRecht, checked before the
+-- settings open); as in database/Quatero.sql, user 1 of a fresh installation has all rights.
+IF OBJECT_ID(N'ZugriffsRechte') IS NULL
+CREATE TABLE [dbo].[ZugriffsRechte] (
+    [Nummer] INT NOT NULL, [RechtID] INT NOT NULL, [Berechtigt] BIT NOT NULL DEFAULT (0),
+    PRIMARY KEY ([Nummer], [RechtID]))
+GO
+DECLARE @Recht int = 1
+WHILE @Recht <= 200
+BEGIN
+    INSERT INTO ZugriffsRechte (Nummer, RechtID, Berechtigt) VALUES (1, @Recht, 1)
+    SET @Recht = @Recht + 1
+END
+GO
+-- Währungen: the currencies (057 tblWährungen, 010's currency page, 049 Waehrung); a fresh
+-- installation holds the home currency (setting Hauswaehrung, default WKZID 1).
+IF OBJECT_ID(N'Währungen') IS NULL
+CREATE TABLE [dbo].[Währungen] (
+    [WKZID] TINYINT NOT NULL, [WKZ] VARCHAR(255) NOT NULL, [FaktorEUR] DECIMAL(18, 8) NULL, [DINWKZ] VARCHAR(1024) NOT NULL,
+    CONSTRAINT [PK_Währungen] PRIMARY KEY ([WKZ]))
+GO
+INSERT INTO Währungen (WKZID, WKZ, FaktorEUR, DINWKZ) VALUES (1, 'EUR', 1, 'EUR')
+GO
+-- The debtors' invoices and bookings, the ledger accounts and the FiBu export selection that 012's
+-- ÖffneFibu opens (093 FiBuExportEingrenzung for the debtors), as in database/Quatero.sql.
+IF OBJECT_ID(N'DebiVerw_Rechnungen') IS NULL
+CREATE TABLE DebiVerw_Rechnungen (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [RechNr] nvarchar(10) NOT NULL UNIQUE,
+    [KdNr] int NULL, [VorgNr] nvarchar(10) NULL, [RechDatum] datetime NULL, [Bankeinzug] bit NULL DEFAULT (0),
+    [RechnungVon] int NULL, [Skontoziel] smallint NULL DEFAULT (0), [Zahlungsziel] smallint NULL DEFAULT (0),
+    [Hauswährung] nvarchar(3) NULL DEFAULT ('EUR'), [Druckwährung] nvarchar(3) NULL DEFAULT ('EUR'), [Sachbearbeiter] nvarchar(30) NULL,
+    [FiBuGebucht] bit NULL DEFAULT (0), [Konto] nvarchar(12) NULL, [Kostenstelle] nvarchar(10) NULL, [UST] float NULL DEFAULT (0),
+    [ExtBemerkung] nvarchar(max) NULL, [Mahnen] bit NULL DEFAULT (1), [DruckBetrag] float NULL, [GoBDGesperrt] datetime NULL)
+GO
+IF OBJECT_ID(N'DebiVerw_Buchungen') IS NULL
+CREATE TABLE [dbo].[DebiVerw_Buchungen] (
+    [ID] INT IDENTITY(1,1) NOT NULL, [KdNr] INT NOT NULL, [VorgNr] NVARCHAR(10) NOT NULL, [RechNr] NVARCHAR(10) NOT NULL,
+    [Datum] DATETIME NOT NULL, [Betrag] DECIMAL(18, 2) NOT NULL, [KontoFiBu] NVARCHAR(MAX) NOT NULL, [KontoEvrovan] NVARCHAR(MAX) NOT NULL,
+    [Bemerkung] NVARCHAR(MAX) NULL, [OPBerechnung] BIT NOT NULL, [FiBuGebucht] BIT NOT NULL, [KST] NVARCHAR(MAX) NULL,
+    CONSTRAINT [PK_DebiVerw_Buchungen] PRIMARY KEY ([ID]))
+GO
+IF OBJECT_ID(N'Konto') IS NULL
+CREATE TABLE [dbo].[Konto] ([ID] INT IDENTITY(1,1) NOT NULL, [Konto] NVARCHAR(12) NULL, [Bezeichnung] NVARCHAR(100) NULL, CONSTRAINT [PK_Konto] PRIMARY KEY ([ID]))
+GO
+IF OBJECT_ID(N'FiBu_Konten') IS NULL
+CREATE TABLE [dbo].[FiBu_Konten] ([Konto] NVARCHAR(50) NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(255) NULL)
+GO
+IF OBJECT_ID(N'FiBu_Export_Auswahl') IS NULL
+CREATE TABLE [dbo].[FiBu_Export_Auswahl] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] NVARCHAR(50) NOT NULL, [Modul] INT NOT NULL,
+    [IDBuchTab] BIGINT NOT NULL, [Auswahl] BIT NOT NULL DEFAULT (1), [BuchDatum] DATETIME NULL, [RechNr] NVARCHAR(255) NULL,
+    [VorgNr] NVARCHAR(255) NULL, [BelegNr] NVARCHAR(255) NULL, [Kundennummer] INT NULL, [Name1] NVARCHAR(255) NULL,
+    [Konto] NVARCHAR(50) NULL, [GegenKonto] NVARCHAR(50) NULL, [KontoEvrovan] NVARCHAR(50) NULL, [Betrag] DECIMAL(18, 2) NULL,
+    [UST] FLOAT NULL, [Kostenstelle] NVARCHAR(50) NULL, [RechnungDatum] DATETIME NULL, [Bemerkung] NVARCHAR(MAX) NULL,
+    [FiBuGebucht] BIT NULL)
+GO
+-- GetFiBu_ExportEingrenzung (FiBuConnect): the debtors' bookings in the filter, chosen for this
+-- workstation's export ("%" leaves a text range open). LiBraS keeps no creditors, so @Modul 1
+-- chooses nothing.
+CREATE PROCEDURE [dbo].[GetFiBu_ExportEingrenzung] @VonAdrNummer int, @BisAdrNummer int, @VonAdrName nvarchar(255), @BisAdrName nvarchar(255),
+    @VonRechNr nvarchar(255), @BisRechNr nvarchar(255), @VonVorgNr nvarchar(255), @BisVorgNr nvarchar(255), @VonBelegNr nvarchar(255), @BisBelegNr nvarchar(255),
+    @VonKonto nvarchar(50), @BisKonto nvarchar(50), @VonGegenKonto nvarchar(50), @BisGegenKonto nvarchar(50), @VonUST float, @BisUST float,
+    @Sachbearbeiter nvarchar(255), @VonBuchDatum datetime, @BisBuchDatum datetime, @FiBuExportiert int, @RechnerID nvarchar(50), @Modul int
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM FiBu_Export_Auswahl WHERE RechnerId = @RechnerID
+    IF @Modul = 0
+        INSERT INTO FiBu_Export_Auswahl (RechnerId, Modul, IDBuchTab, BuchDatum, RechNr, VorgNr, Kundennummer, Name1, Konto, GegenKonto, KontoEvrovan, Betrag, UST, Kostenstelle, RechnungDatum, Bemerkung, FiBuGebucht)
+        SELECT @RechnerID, 0, b.ID, b.Datum, b.RechNr, b.VorgNr, b.KdNr, (SELECT MIN(a.Name1) FROM Adressen a WHERE a.Nummer = b.KdNr AND a.Gruppe = 1), b.KontoFiBu, r.Konto, b.KontoEvrovan, b.Betrag, r.UST, ISNULL(b.KST, r.Kostenstelle), r.RechDatum, b.Bemerkung, b.FiBuGebucht
+        FROM DebiVerw_Buchungen b LEFT OUTER JOIN DebiVerw_Rechnungen r ON r.RechNr = b.RechNr
+        WHERE b.KdNr BETWEEN @VonAdrNummer AND @BisAdrNummer AND b.Datum BETWEEN @VonBuchDatum AND @BisBuchDatum
+          AND (@VonRechNr = N'%' OR b.RechNr >= @VonRechNr) AND (@BisRechNr = N'%' OR b.RechNr <= @BisRechNr)
+          AND (@VonVorgNr = N'%' OR b.VorgNr >= @VonVorgNr) AND (@BisVorgNr = N'%' OR b.VorgNr <= @BisVorgNr)
+          AND (@VonKonto = N'%' OR b.KontoFiBu >= @VonKonto) AND (@BisKonto = N'%' OR b.KontoFiBu <= @BisKonto)
+          AND (@VonGegenKonto = N'%' OR r.Konto >= @VonGegenKonto) AND (@BisGegenKonto = N'%' OR r.Konto <= @BisGegenKonto)
+          AND ISNULL(r.UST, 0) BETWEEN @VonUST AND @BisUST
+          AND (ISNULL(@Sachbearbeiter, N'%') = N'%' OR r.Sachbearbeiter = @Sachbearbeiter)
+          AND (@FiBuExportiert = 2 OR b.FiBuGebucht = @FiBuExportiert)
+    SELECT * FROM FiBu_Export_Auswahl WHERE RechnerId = @RechnerID ORDER BY BuchDatum, ID
+END
+GO
+-- TMP_Artikel_SucheErgebnis: the hits of an online bibliographic search of one installation
+-- (ProgID; 105 clsCDBib and the wholesalers' APIs), linked to an article by its EAN/ISBN.
+IF OBJECT_ID(N'TMP_Artikel_SucheErgebnis') IS NULL
+CREATE TABLE [dbo].[TMP_Artikel_SucheErgebnis] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProgID] NVARCHAR(255) NULL, [Artikelident] INT NOT NULL DEFAULT (0), [EAN] VARCHAR(20) NULL)
+GO
+-- Adressen_Anschrift: an address's label written by hand (030 clsAdressEtikettDruck's AnschriftManuell).
+IF OBJECT_ID(N'Adressen_Anschrift') IS NULL
+CREATE TABLE [dbo].[Adressen_Anschrift] (
+    [KundenGruppe] TINYINT NOT NULL, [KundenNr] INT NOT NULL, [Anschrift] NVARCHAR(MAX) NULL,
+    PRIMARY KEY ([KundenGruppe], [KundenNr]))
+GO
+-- Ausgaben_Texte: the reasons of a till payout with their FiBu account and VAT code (021
+-- clsUiAuszahlungen, 030 clsKasseAusgabenDetailsDruck).
+IF OBJECT_ID(N'Ausgaben_Texte') IS NULL
+CREATE TABLE [dbo].[Ausgaben_Texte] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(100) NULL, [Fibu_Konto] NVARCHAR(20) NULL, [MwstKz] NVARCHAR(5) NULL)
+GO
+-- The columns of KleinteilKopf and Kleinteilelemente that 056's invoice data context maps
+-- (RechnungDataContext, read by the e-invoice clsERechnung that 012's sendeERechnung runs). Zeitmarke
+-- is plain binary here: the stand-in adds no rowversion column to a table that stands.
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Bezeichnung] NVARCHAR(30) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RechnungNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [LieferscheinNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AngebotsNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Anrede] NVARCHAR(30) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Name1] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Name2] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Name3] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Strasse] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Ort] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [VorNummer] NVARCHAR(5) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [VorText] NTEXT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [SchlussNummer] NVARCHAR(5) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [SchlussText] NTEXT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [ZahlNummer] NVARCHAR(5) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [ZahlBedingung] NTEXT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [BuchnungsDatum] DATETIME NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [SachbearbeiterNummer] NVARCHAR(6) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [LS_Gedruckt] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AG_Gedruckt] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RG_Gedruckt] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Gebucht] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Konto] NVARCHAR(20) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [GegenKonto] NVARCHAR(20) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Rabatt] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Skonto] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Beschreibung] NTEXT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [KalkulationsArt] NVARCHAR(1) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [KalkulationNettoPreis] NVARCHAR(1) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [KalkulationsMulti] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [SkontoZiel] SMALLINT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [ZahlungZiel] SMALLINT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [VorgangsNummer] NVARCHAR(8) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Abgeschlossen] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Kopieren] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Bezahlt] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Preisgruppe] NVARCHAR(6) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [SammelLieferscheine] NVARCHAR(50) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Land] NVARCHAR(3) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [NettoRechnung] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AuftragsBestaetigungsNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AboNummer] INT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AboRechnungsNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AboLieferscheinNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [GesamtRabatt] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RechnungsBetrag] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AKontoRechnungsNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [SuchName] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [EuroRechnung] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Sicherheitseinbehalt] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Kennzeichen] NVARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [KM_Stand] INT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Betriebsstunden] NVARCHAR(20) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Kälte_Type] NVARCHAR(30) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Kälte_SerienNummer] NVARCHAR(20) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [ServiceOrt] NTEXT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Mängel] NTEXT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [HausWährung] SMALLINT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [DruckWährung] SMALLINT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RechnungMwst_7] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RechnungMwst_16] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Wie_Bezahlt] NVARCHAR(50) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Seriennummer] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [SeriennummerText] NVARCHAR(50) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Auftrag] INT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [BankEinzug] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Bankname] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [BLZ] NVARCHAR(10) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [BankKonto] NVARCHAR(10) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [KontoInhaber] NVARCHAR(30) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RechnungBetragMwst_0] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RechnungBetragMwst_7] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RechnungBetragMwst_16] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RGGutschriftsNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [LieferscheinBetrag] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [LieferscheinBetrag_0] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [LieferscheinBetrag_7] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [LieferscheinBetrag_16] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [ZurAnsicht] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [ZurAnsicht_Bis] DATETIME NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Sachbearbeiter] INT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Kostenstelle] NVARCHAR(30) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [InEuro] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Chef_Bemerkung] NTEXT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [FirmenBestellungsNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Gruppe] SMALLINT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_KundenNummer] INT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Anrede] NVARCHAR(20) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Name1] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Name2] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Name3] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Land] NVARCHAR(3) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Ort] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_PLZ] VARCHAR(8) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Strasse] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Anrede_Titel] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RabattBetrag] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Abo_Benachrichtigung] NTEXT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [LetzterAbgleich] DATETIME NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [LetzteBearbeitung] DATETIME NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [InternetBestellungsNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Anrede_Titel] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Suchname] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [PLZ] NVARCHAR(8) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RemissionsNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Kundendatenblatt_Gedruckt] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Lieferdatum] DATETIME NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Bestelldatum] DATETIME NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [MWSTVoll] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [MWSTHalb] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [KundenKontoGebucht] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Organschaft] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RM_Gedruckt] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [GS_Gedruckt] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Gedruckt_Am] DATETIME NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [EPDruck4Kommastellen] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [LieferscheinRückgabeNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Anschrift] TEXT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Anschrift] TEXT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Zeitmarke] BINARY(8) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [LS_OhneBeschreibung] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [IBAN] VARCHAR(34) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [BIC] VARCHAR(11) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [NichtEUKunde] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Mandatsreferenz] VARCHAR(20) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AT_KD_SteuerregistrierNr] VARCHAR(30) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AT_Auftragsreferenz] VARCHAR(30) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AuftragsbestaetigungBetrag] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AuftragsbestaetigungBetrag_0] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AuftragsbestaetigungBetrag_7] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AuftragsbestaetigungBetrag_16] FLOAT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [PositionsNummer] INT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [HKZ] NVARCHAR(4) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [BestellNummer] NVARCHAR(15) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Text1] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Text2] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Text3] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Langtext] NTEXT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Ek] FLOAT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Vk2] FLOAT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Multi] FLOAT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Rabatt] FLOAT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [LohnMinuten] FLOAT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Kennziffer] NVARCHAR(2) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [VonPos] INT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [BisPos] INT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Paket] NVARCHAR(1) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Kopieren] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Gedruckt] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Verarbeitet] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Mwst] NVARCHAR(1) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Gebucht] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [ReservierungsNummer] NVARCHAR(12) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [VorgangsArtikel] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [MengenEinheit] NVARCHAR(10) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Stueck Lager] FLOAT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Lager] INT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Kostenstelle] NVARCHAR(30) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Besteller] NVARCHAR(30) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Bemerkung] NVARCHAR(30) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Sachbearbeiter] INT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Lieferant] INT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [BestandNachVK] FLOAT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [LetzterAbgleich] DATETIME NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [LetzteBearbeitung] DATETIME NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [LG_Buch_Übertragen] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Gutschein_Erstellt] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Bestellt] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Zeitmarke] BINARY(8) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [BestellMenge] FLOAT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Menge_AusLager] FLOAT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [FilialNr] INT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [MwstSatz] FLOAT NULL;
 GO

@@ -19,7 +19,8 @@ Friend Module AdrDetailsBindung
                 ' Written at every change, so no typed value waits for the focus to leave; an empty
                 ' box stands for NULL.
                 Dim b As New Binding(Prop, nBs, dt.Columns(Feld).ColumnName, True, DataSourceUpdateMode.OnPropertyChanged)
-                b.NullValue = If(Prop = "Checked", CObj(False), If(Prop = "Text", "", Nothing))
+                ' A date box keeps the date it shows for NULL (Mono's binding can't put NULL into it).
+                b.NullValue = If(Prop = "Checked", CObj(False), If(Prop = "Text", "", If(Prop = "Value", CObj(CType(ctl, DateTimePicker).Value), Nothing)))
                 If Prop = "Text" Then AddHandler b.Parse, Sub(s, e) If String.IsNullOrEmpty(TryCast(e.Value, String)) Then e.Value = DBNull.Value
                 ctl.DataBindings.Add(b)
             End If

@@ -80,7 +80,7 @@ Public Class clsAdressenNotizDruck
                       "Convert(varchar(10), AdressenLogbuch.WiedervorlageDatum, 104) + ' ' + Convert(varchar(5), AdressenLogbuch.WiedervorlageDatum, 108) As  " & _
                       "WiedervorlageDatum, '' AS Erfasser, " & _
                       "Adressen.SuchName, Adressen.Name1, Adressen.Name2, " & _
-                      "Adressen.PLZ, Adressen.Ort, Adressen.Straße, Adressen.Land, Adressen.Telefon  " & _
+                      "Adressen.PLZ, Adressen.Ort, Adressen.Strasse AS Straße, Adressen.Land, Adressen.Telefon  " & _
                       "FROM AdressenLogbuch INNER JOIN Adressen ON Adressen.Nummer=AdressenLogbuch.AdrNummer " & _
                       "AND Adressen.Gruppe=AdressenLogbuch.AdrGruppe "
             Else
@@ -94,7 +94,7 @@ Public Class clsAdressenNotizDruck
                            "Convert(varchar(10), AdressenLogbuch.WiedervorlageDatum, 104) + ' ' + Convert(varchar(5), AdressenLogbuch.WiedervorlageDatum, 108) As  " & _
                            "WiedervorlageDatum, '' AS Erfasser, " & _
                            "Adressen.SuchName, Adressen.Name1, Adressen.Name2, " & _
-                           "Adressen.PLZ, Adressen.Ort, Adressen.Straße, Adressen.Land, Adressen.Telefon  " & _
+                           "Adressen.PLZ, Adressen.Ort, Adressen.Strasse AS Straße, Adressen.Land, Adressen.Telefon  " & _
                            "FROM AdressenLogbuch INNER JOIN Adressen ON Adressen.Nummer=AdressenLogbuch.AdrNummer " & _
                            "AND Adressen.Gruppe=AdressenLogbuch.AdrGruppe "
                 cmdSQL.CommandText &= "WHERE AdrGruppe=@Gruppe AND AdrNummer=@Nummer " & _
@@ -113,7 +113,7 @@ Public Class clsAdressenNotizDruck
                           "Convert(varchar(10), AdressenLogbuch.WiedervorlageDatum, 104) + ' ' + Convert(varchar(5), AdressenLogbuch.WiedervorlageDatum, 108) As  " & _
                           "WiedervorlageDatum, '' AS Erfasser, " & _
                           "Adressen.SuchName, Adressen.Name1, Adressen.Name2, " & _
-                          "Adressen.PLZ, Adressen.Ort, Adressen.Straße, Adressen.Land, Adressen.Telefon  " & _
+                          "Adressen.PLZ, Adressen.Ort, Adressen.Strasse AS Straße, Adressen.Land, Adressen.Telefon  " & _
                           "FROM AdressenLogbuch INNER JOIN Adressen ON Adressen.Nummer=AdressenLogbuch.AdrNummer " & _
                           "AND Adressen.Gruppe=AdressenLogbuch.AdrGruppe"
             ' Design list: every note with a remark, with no row limit.

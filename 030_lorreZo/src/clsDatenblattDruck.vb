@@ -27,7 +27,7 @@ Public Class clsDatenblattDruck
             ' TOP 5 keeps the designer sample small. Straße is also returned as Strasse so the
             ' field can be used without ß. Bit flags are converted to int to give 0 or 1.
             xCmd.CommandText = " SELECT TOP 5 Adressen.Gruppe As AdrGruppe, Adressen.Nummer As AdrNummer, " _
-                                & " Adressen.Anrede, Adressen.SuchName, Adressen.Name1, Adressen.Name2, Adressen.Straße, Adressen.Straße as Strasse, Adressen.Land, " _
+                                & " Adressen.Anrede, Adressen.SuchName, Adressen.Name1, Adressen.Name2, Adressen.Strasse AS Straße, Adressen.Strasse, Adressen.Land, " _
                                 & " Adressen.PLZ, Adressen.Ort, Adressen.Telefon, Adressen.Fax, Adressen.Handy As Mobil,  " _
                                 & " Adressen.Name3, Adressen.eMail, Adressen.Website, Adressen.Anrede, Adressen.zuHänden, Adressen.BankName, Adressen.BankKontoNummer,  " _
                                 & " Adressen.BLZ, Adressen.BIC, Adressen.IBAN, Adressen.KontoInhaber,   " _

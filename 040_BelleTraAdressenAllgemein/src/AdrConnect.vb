@@ -32,7 +32,7 @@ Public Class AdrConnect
         cmd.Parameters.AddWithValue("@SuchWortNr", SQL_SuchwortNr)
         cmd.Parameters.AddWithValue("@KundenKartenNr", If(SuchBegriff, ""))
 
-        SqlCommand = "SELECT a.Gruppe, a.Nummer, a.SuchName, a.Name1, a.Name2, a.Straße, a.PLZ, a.Ort " &
+        SqlCommand = "SELECT a.Gruppe, a.Nummer, a.SuchName, a.Name1, a.Name2, a.Strasse AS Straße, a.PLZ, a.Ort " &
 " FROM Adressen a " &
 " WHERE (a.Gruppe=@Gruppe OR @GruppeEgal=1)"
 
@@ -52,7 +52,7 @@ Public Class AdrConnect
 
         If AlleFelderDurchsuchen Then
             sqlFelder &= "  OR  a.Name2 LIKE @SuchWort  " &
-        " OR  a.Straße LIKE @SuchWort  " &
+        " OR  a.Strasse LIKE @SuchWort  " &
         " OR  a.Ort LIKE @SuchWort  " &
         " OR  a.PLZ LIKE @SuchWort "
         End If
