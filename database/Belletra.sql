@@ -195,12 +195,12 @@ CREATE TABLE [dbo].[Adressen] (
     [zuHänden] VARCHAR(MAX) NULL,
     [Bemerkung] TEXT NULL,
     [Anlagedatum] DATETIME NULL,
-    [Markiert] BIT NULL,
+    [Markiert] BIT NULL DEFAULT (0),
     [BankName] VARCHAR(MAX) NULL,
     [BLZ] VARCHAR(MAX) NULL,
     [BankKontoNummer] VARCHAR(MAX) NULL,
     [KontoInhaber] VARCHAR(MAX) NULL,
-    [Bankeinzung] BIT NULL,
+    [Bankeinzung] BIT NULL DEFAULT (0),
     [Bearbeiter] VARCHAR(MAX) NULL,
     [Rabatt] FLOAT NULL,
     [Zahlungsfrist] SMALLINT NULL,
@@ -214,19 +214,19 @@ CREATE TABLE [dbo].[Adressen] (
     [UmsatzSteuerID] VARCHAR(MAX) NULL,
     [SozialversicherungsNr] VARCHAR(MAX) NULL,
     [Geburtstag] DATETIME NULL,
-    [Nachricht_Bestelleingang_eMail] BIT NULL,
-    [Nachricht_Bestelleingang_SMS] BIT NULL,
-    [Nachricht_Fehlermeldung_eMail] BIT NULL,
-    [Nachricht_Fehlermeldung_SMS] BIT NULL,
-    [Nachricht_Wareneingang_eMail] BIT NULL,
-    [Nachricht_Wareneingang_SMS] BIT NULL,
+    [Nachricht_Bestelleingang_eMail] BIT NULL DEFAULT (0),
+    [Nachricht_Bestelleingang_SMS] BIT NULL DEFAULT (0),
+    [Nachricht_Fehlermeldung_eMail] BIT NULL DEFAULT (0),
+    [Nachricht_Fehlermeldung_SMS] BIT NULL DEFAULT (0),
+    [Nachricht_Wareneingang_eMail] BIT NULL DEFAULT (0),
+    [Nachricht_Wareneingang_SMS] BIT NULL DEFAULT (0),
     [VorTextNr] CHAR(255) NULL,
     [SchlussTextNr] CHAR(255) NULL,
     [ZahlBedingNr] CHAR(255) NULL,
-    [FirmenKunde] BIT NULL,
+    [FirmenKunde] BIT NULL DEFAULT (0),
     [Rechnungskopien] SMALLINT NULL,
     [AbobenachrichtigungspreisKz] SMALLINT NULL,
-    [Auto_RechnungsErstellung] BIT NULL,
+    [Auto_RechnungsErstellung] BIT NULL DEFAULT (0),
     [VerkehrsNr] VARCHAR(MAX) NULL,
     [VerlagsStammNr] NVARCHAR(MAX) NULL,
     [Verlagsauslieferung] VARCHAR(MAX) NULL,
@@ -234,44 +234,44 @@ CREATE TABLE [dbo].[Adressen] (
     [Kontaktperson] VARCHAR(MAX) NULL,
     [BAG] SMALLINT NULL DEFAULT (0),
     [VersandArt] VARCHAR(MAX) NULL,
-    [Bestell_Verlagsauslieferung] BIT NULL,
+    [Bestell_Verlagsauslieferung] BIT NULL DEFAULT (0),
     [Franko ab] MONEY NULL,
-    [Könemann] BIT NULL,
+    [Könemann] BIT NULL DEFAULT (0),
     [Remissionstage] SMALLINT NULL,
-    [Kundendatenblatt_Gedruckt] BIT NULL,
+    [Kundendatenblatt_Gedruckt] BIT NULL DEFAULT (0),
     [Homepage] VARCHAR(MAX) NULL,
-    [Vormerken] BIT NULL,
-    [VNAusAdresse] BIT NULL,
+    [Vormerken] BIT NULL DEFAULT (0),
+    [VNAusAdresse] BIT NULL DEFAULT (0),
     [Bonität] SMALLINT NULL,
     [Jahresguthaben] FLOAT NULL,
     [AktuellesGuthaben] FLOAT NULL,
-    [Organschaft] BIT NULL,
+    [Organschaft] BIT NULL DEFAULT (0),
     [Letzte_Änderung] DATETIME NULL,
-    [VVAAuslieferung] BIT NULL,
-    [BestGruppieren] BIT NULL,
+    [VVAAuslieferung] BIT NULL DEFAULT (0),
+    [BestGruppieren] BIT NULL DEFAULT (0),
     [MitgliedIn] SMALLINT NULL,
     [Mitgliedsnummer] VARCHAR(MAX) NULL,
-    [Anrufen] BIT NULL,
-    [AutoBestellung] BIT NULL,
+    [Anrufen] BIT NULL DEFAULT (0),
+    [AutoBestellung] BIT NULL DEFAULT (0),
     [AutoBestellung_Zeit] DATETIME NULL,
     [FormVorlage01] SMALLINT NULL,
     [FormVorlage02] SMALLINT NULL,
     [KundenKartenNr] VARCHAR(MAX) NULL,
-    [ProPositionNeueRg] BIT NULL,
-    [LS_OhneBeschreibung] BIT NULL,
-    [KeinAbholschein] BIT NULL,
+    [ProPositionNeueRg] BIT NULL DEFAULT (0),
+    [LS_OhneBeschreibung] BIT NULL DEFAULT (0),
+    [KeinAbholschein] BIT NULL DEFAULT (0),
     [IBAN] VARCHAR(MAX) NULL,
     [BIC] VARCHAR(MAX) NULL,
-    [BücherGilde] BIT NULL,
-    [MinBestellwert] FLOAT NULL,
-    [MinBestellAnzahl] FLOAT NULL,
-    [MinBestellwertAktion] SMALLINT NULL,
-    [MinBestellAnzahlAktion] SMALLINT NULL,
-    [Kunde_deaktiv] BIT NULL,
-    [LS_MWSTSatz_Voll] FLOAT NULL,
-    [LS_MWSTSatz_halb] FLOAT NULL,
-    [MaxPosBestellMenge] FLOAT NULL,
-    [MaxPosBestellMengeAktion] SMALLINT NULL,
+    [BücherGilde] BIT NULL DEFAULT (0),
+    [MinBestellwert] FLOAT NULL DEFAULT (0),
+    [MinBestellAnzahl] FLOAT NULL DEFAULT (0),
+    [MinBestellwertAktion] SMALLINT NULL DEFAULT (0),
+    [MinBestellAnzahlAktion] SMALLINT NULL DEFAULT (0),
+    [Kunde_deaktiv] BIT NULL DEFAULT (0),
+    [LS_MWSTSatz_Voll] FLOAT NULL DEFAULT (0),
+    [LS_MWSTSatz_halb] FLOAT NULL DEFAULT (0),
+    [MaxPosBestellMenge] FLOAT NULL DEFAULT (0),
+    [MaxPosBestellMengeAktion] SMALLINT NULL DEFAULT (0),
     [AutoBestellung_ZeitSA] DATETIME NULL,
     [AuslieferungID] INT NULL,
     [ModusMinBestWert] TINYINT NULL,
@@ -329,7 +329,7 @@ CREATE TABLE [dbo].[Artikel] (
     [MIN Bestand] FLOAT NULL,
     [Max Bestand] FLOAT NULL,
     [Opt Bestand] FLOAT NULL,
-    [VK] FLOAT NULL,
+    [VK] FLOAT NULL DEFAULT (0),
     [Preisinfo] VARCHAR(MAX) NULL,
     [Bestand] FLOAT NULL,
     [GesZugang] FLOAT NULL,
@@ -3173,7 +3173,8 @@ CREATE TABLE [dbo].[Ausgaben_Texte] (
 GO
 -- The columns of KleinteilKopf and Kleinteilelemente that 056's invoice data context maps
 -- (RechnungDataContext, read by the e-invoice clsERechnung that 012's sendeERechnung runs). Zeitmarke
--- is plain binary here: the stand-in adds no rowversion column to a table that stands.
+-- is plain binary here: the stand-in adds no rowversion column to a table that stands. The flags and
+-- amounts of Adressen that it maps as NOT NULL default to 0 in the table above.
 ALTER TABLE [dbo].[KleinteilKopf] ADD [Bezeichnung] NVARCHAR(30) NULL;
 ALTER TABLE [dbo].[KleinteilKopf] ADD [RechnungNummer] VARCHAR(15) NULL;
 ALTER TABLE [dbo].[KleinteilKopf] ADD [LieferscheinNummer] VARCHAR(15) NULL;
@@ -3291,9 +3292,9 @@ ALTER TABLE [dbo].[KleinteilKopf] ADD [GS_Gedruckt] BIT NOT NULL DEFAULT (0);
 ALTER TABLE [dbo].[KleinteilKopf] ADD [Gedruckt_Am] DATETIME NULL;
 ALTER TABLE [dbo].[KleinteilKopf] ADD [EPDruck4Kommastellen] BIT NOT NULL DEFAULT (0);
 ALTER TABLE [dbo].[KleinteilKopf] ADD [LieferscheinRückgabeNummer] VARCHAR(15) NULL;
-ALTER TABLE [dbo].[KleinteilKopf] ADD [Anschrift] TEXT NULL;
-ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Anschrift] TEXT NULL;
-ALTER TABLE [dbo].[KleinteilKopf] ADD [Zeitmarke] BINARY(8) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Anschrift] NTEXT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Anschrift] NTEXT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Zeitmarke] BINARY(8) NOT NULL DEFAULT (0x0000000000000001);
 ALTER TABLE [dbo].[KleinteilKopf] ADD [LS_OhneBeschreibung] BIT NOT NULL DEFAULT (0);
 ALTER TABLE [dbo].[KleinteilKopf] ADD [IBAN] VARCHAR(34) NULL;
 ALTER TABLE [dbo].[KleinteilKopf] ADD [BIC] VARCHAR(11) NULL;
@@ -3342,9 +3343,31 @@ ALTER TABLE [dbo].[Kleinteilelemente] ADD [LetzteBearbeitung] DATETIME NULL;
 ALTER TABLE [dbo].[Kleinteilelemente] ADD [LG_Buch_Übertragen] BIT NOT NULL DEFAULT (0);
 ALTER TABLE [dbo].[Kleinteilelemente] ADD [Gutschein_Erstellt] BIT NOT NULL DEFAULT (0);
 ALTER TABLE [dbo].[Kleinteilelemente] ADD [Bestellt] BIT NOT NULL DEFAULT (0);
-ALTER TABLE [dbo].[Kleinteilelemente] ADD [Zeitmarke] BINARY(8) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Zeitmarke] BINARY(8) NOT NULL DEFAULT (0x0000000000000001);
 ALTER TABLE [dbo].[Kleinteilelemente] ADD [BestellMenge] FLOAT NULL;
 ALTER TABLE [dbo].[Kleinteilelemente] ADD [Menge_AusLager] FLOAT NULL;
 ALTER TABLE [dbo].[Kleinteilelemente] ADD [FilialNr] INT NULL;
 ALTER TABLE [dbo].[Kleinteilelemente] ADD [MwstSatz] FLOAT NULL;
+GO
+-- SArtikel_Suche: the articles under each of their EANs, the ISBN and the further EANs of
+-- Artikel_EAN (105 ArtikelSucheSQL finds a title by it before an online search adds one).
+CREATE VIEW SArtikel_Suche AS
+SELECT a.*, a.ISBN AS EAN FROM Artikel a
+UNION ALL
+SELECT a.*, e.EAN AS EAN FROM Artikel a INNER JOIN Artikel_EAN e ON e.Artikelident = a.Artikelident
+GO
+-- TMP_Artikel_LetztImportierte_verarbeiten: the articles an installation's online search took in
+-- last (105 modArtikel), numbered per ProgID, for the screens that show them.
+IF OBJECT_ID(N'TMP_Artikel_LetztImportierte_verarbeiten') IS NULL
+CREATE TABLE [dbo].[TMP_Artikel_LetztImportierte_verarbeiten] (
+    [ProgID] NVARCHAR(255) NOT NULL, [LfdNr] INT NOT NULL, [Artikelident] INT NULL, [LieferantNr] INT NULL,
+    PRIMARY KEY ([ProgID], [LfdNr]))
+GO
+-- Artikel_HistoryVerlage / Artikel_HistoryAutoren: the publisher and author names met so far (105
+-- adds a new publisher of a title it takes in; 060's main data page offers them).
+IF OBJECT_ID(N'Artikel_HistoryVerlage') IS NULL
+CREATE TABLE [dbo].[Artikel_HistoryVerlage] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [VerlagBez] NVARCHAR(255) NULL)
+GO
+IF OBJECT_ID(N'Artikel_HistoryAutoren') IS NULL
+CREATE TABLE [dbo].[Artikel_HistoryAutoren] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [AutorName] NVARCHAR(255) NULL)
 GO

@@ -431,10 +431,10 @@ Public Module modString
     End Enum
 
     ''' <summary>
-    ''' Nothing and "" both give DefaultString. Any other string, even one of spaces, is returned as
+    ''' Nothing, DBNull and "" give DefaultString. Any other string, even one of spaces, is returned as
     ''' is.
     ''' </summary>
-    Function nz(ByVal str As String, Optional ByVal DefaultString As String = "") As String
+    Function nz(ByVal str As Object, Optional ByVal DefaultString As String = "") As String
 
         If str Is Nothing OrElse IsDBNull(str) OrElse str.Equals(String.Empty) Then
             Return DefaultString
