@@ -23,7 +23,9 @@ Public Class DruckTestFormTests
         RegistryStr.SaveSetting(RegistrySection.Programm, "DatenMDB", Ordner & "daten.mdb")
         RegistryStr.SaveSetting(RegistrySection.Programm, "ProgrammMDE", Ordner & "programm.mde")
         Directory.CreateDirectory(Ordner & "Formular")
-        File.WriteAllText(Ordner & "Formular/KasseVorgangsListe.LST", "")
+        For Each vorlage In {"KasseVorgangsListe.LST", "AdrEtikett.lbl", "AdressenNotizblatt.LST", "KasseAusgabeKontenDetails.LST"}
+            File.WriteAllText(Ordner & "Formular/" & vorlage, "")
+        Next
     End Sub
 
     Private Shared Sub Sql(text As String)
@@ -48,5 +50,44 @@ Public Class DruckTestFormTests
         Assert.Contains("MatchCode=Kasse zwei", text)
         Assert.DoesNotContain("Kasse eins", text)
         form.Dispose()
+    End Sub
+    ''' <summary>Runs the click handler of the test form's button as a click does.</summary>
+    Private Shared Sub Klicken(handler As String)
+        Dim typ = GetType(Global.syvaTor.Form1).Assembly.GetTypes().Single(Function(t) t.Name = "MyApplication")
+        Dim app = Activator.CreateInstance(typ)
+        typ.GetMethod("OnCreateMainForm", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(app, Nothing)
+        Dim form = DirectCast(typ.GetProperty("MainForm", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(app), Form)
+        form.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {form, EventArgs.Empty})
+        form.Dispose()
+    End Sub
+
+    ''' <summary>The address label (Button7) of customer 1010 with its hand-written label; the note sheet with the address's street.</summary>
+    <Fact>
+    Public Sub EtikettUndNotizblatt_DruckenDieAdresseDesKunden()
+        Sql("DELETE FROM Adressen WHERE Gruppe = 1 AND Nummer = 1010")
+        Sql("INSERT INTO Adressen (Gruppe, Nummer, SuchName, Name1, Strasse, PLZ, Ort) VALUES (1, 1010, 'Etikett', 'Ida Etikett', 'Hauptstr. 1', '53111', 'Bonn')")
+        Sql("INSERT INTO Adressen_Anschrift (KundenGruppe, KundenNr, Anschrift) VALUES (1, 1010, 'Frau Ida Etikett, Postfach 7')")
+        Sql("SET IDENTITY_INSERT AdressenLogbuch ON; INSERT INTO AdressenLogbuch (LogID, AdrGruppe, AdrNummer, Datum, Bemerkung) VALUES (43, 1, 1010, GETDATE(), 'Rückruf'); SET IDENTITY_INSERT AdressenLogbuch OFF")
+
+        Klicken("Button7_Click")
+        Assert.Contains("AnschriftManuell=Frau Ida Etikett, Postfach 7", File.ReadAllText(Ordner & "AdrEtikett.txt"))
+        Klicken("cmd_PrintNotizblatt_Click")
+        Dim notiz = File.ReadAllText(Ordner & "AdressenNotizblatt.txt")
+        Assert.Contains("Straße=Hauptstr. 1", notiz)
+        Assert.Contains("Bemerkung=Rückruf", notiz)
+    End Sub
+
+    ''' <summary>The payouts per FiBu account of the year (Ausgaben_Texte names the accounts).</summary>
+    <Fact>
+    Public Sub AusgabeKonten_SummiertDieAuszahlungenJeKonto()
+        Sql("DELETE FROM Kassenzahlungen; DELETE FROM KassenVorgänge; DELETE FROM KassenBelege")
+        Sql("INSERT INTO Ausgaben_Texte (Bezeichnung, Fibu_Konto, MwstKz) VALUES ('Porto', '4910', '2'), ('Reinigung', '4250', '1')")
+        Sql("INSERT INTO KassenBelege (KassenNr, BelegNr, Datum, Geparkt) VALUES (1, 21, GETDATE(), 0)")
+        Sql("INSERT INTO KassenVorgänge (KassenNr, BelegNr, LfdNummer, VorgangsArt, FiBu_Konto, MWSt, Menge, VK) VALUES (1, 21, 1, 7, '4910', '2', 1, 4.5)")
+
+        Klicken("cmdPrintAusgabeKonten_Click")
+        Dim text = File.ReadAllText(Ordner & "KasseAusgabeKontenDetails.txt")
+        Assert.Contains("KontoBezeichnung=Porto", text)
+        Assert.DoesNotContain("Reinigung", text)
     End Sub
 End Class
