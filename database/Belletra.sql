@@ -3371,3 +3371,299 @@ GO
 IF OBJECT_ID(N'Artikel_HistoryAutoren') IS NULL
 CREATE TABLE [dbo].[Artikel_HistoryAutoren] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [AutorName] NVARCHAR(255) NULL)
 GO
+-- Tables more LiBraS jobs read (python3 ../shared/tools/missing-tables), with the columns their callers use.
+-- Publishers' distributors (105 modArtikel adds the one a title names; Adressen.AuslieferungID points at it).
+IF OBJECT_ID(N'Adressen_Auslieferungen') IS NULL
+CREATE TABLE [dbo].[Adressen_Auslieferungen] ([AuslieferungID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(100) NULL)
+GO
+-- The times at which a supplier's orders are sent (020 AdrDetailsLieferant_SendeZeiten).
+IF OBJECT_ID(N'Adressen_Lieferanten_SendeZeiten') IS NULL
+CREATE TABLE [dbo].[Adressen_Lieferanten_SendeZeiten] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [LieferantID] INT NOT NULL, [Zeit] NVARCHAR(10) NULL, [Samstag] BIT NOT NULL DEFAULT (0),
+    [PrüfenVerzögerung] INT NULL)
+GO
+-- Cost centres and further phone numbers of an address (020 Adresse moves them with a new number).
+IF OBJECT_ID(N'AdressenKostenstellen') IS NULL
+CREATE TABLE [dbo].[AdressenKostenstellen] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [AdrGruppe] TINYINT NOT NULL, [AdrNummer] INT NOT NULL, [Kostenstelle] NVARCHAR(30) NULL)
+GO
+IF OBJECT_ID(N'AdressenTelefon') IS NULL
+CREATE TABLE [dbo].[AdressenTelefon] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [AdrGruppe] TINYINT NOT NULL, [AdrNummer] INT NOT NULL, [ZeilenNr] INT NULL, [Telefon] NVARCHAR(50) NULL)
+GO
+-- Departments of the shop (010 AbteilungenView, 020's supplier page).
+IF OBJECT_ID(N'Artikel_Abteilungen') IS NULL
+CREATE TABLE [dbo].[Artikel_Abteilungen] ([AbteilungNr] INT NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(100) NULL)
+GO
+-- Changes of an article's blocked fields (060 ArtikelDetailsAuditLog).
+IF OBJECT_ID(N'Artikel_AuditLog') IS NULL
+CREATE TABLE [dbo].[Artikel_AuditLog] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Artikelident] INT NOT NULL, [Zeit] DATETIME NULL DEFAULT (GETDATE()),
+    [Matchcode_Alt] NVARCHAR(100) NULL, [Matchcode_Neu] NVARCHAR(100) NULL, [Matchcode_Blockieren_alt] BIT NULL, [Matchcode_Blockieren_neu] BIT NULL,
+    [VK_alt] FLOAT NULL, [VK_neu] FLOAT NULL, [VK_Blockieren_alt] BIT NULL, [VK_Blockieren_neu] BIT NULL,
+    [Warengruppe_alt] NVARCHAR(50) NULL, [Warengruppe_Neu] NVARCHAR(50) NULL, [Warengruppe_Blockieren_alt] BIT NULL, [Warengruppe_Blockieren_neu] BIT NULL,
+    [Verlag_Alt] NVARCHAR(100) NULL, [Verlag_neu] NVARCHAR(100) NULL, [Verlag_Blockieren_alt] BIT NULL, [Verlag_Blockieren_neu] BIT NULL)
+GO
+-- Reasons for breaking off an order (010 ArtikelBestellAbbruchView).
+IF OBJECT_ID(N'Artikel_BestellAbbruch_Kopf') IS NULL
+CREATE TABLE [dbo].[Artikel_BestellAbbruch_Kopf] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Beschreibung] NVARCHAR(255) NULL, [WeitereOptionen] NVARCHAR(MAX) NULL)
+GO
+-- Free settings rows of the bibliographic sources, Feld2 naming the source (010 AnablitzView).
+IF OBJECT_ID(N'Artikel_Biblo') IS NULL
+CREATE TABLE [dbo].[Artikel_Biblo] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Feld2] NVARCHAR(255) NULL)
+GO
+-- The articles chosen for a label print (060 Artikel, ArtikelEtikettDruck).
+IF OBJECT_ID(N'Artikel_DruckStapel') IS NULL
+CREATE TABLE [dbo].[Artikel_DruckStapel] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Artikelident] INT NOT NULL)
+GO
+-- The column assignments of an Excel article import (060 Artikel_Import), per ImportTyp.
+IF OBJECT_ID(N'Artikel_ExcelMitZuweisung') IS NULL
+CREATE TABLE [dbo].[Artikel_ExcelMitZuweisung] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ImportTyp] INT NOT NULL, [Bezeichnung] NVARCHAR(100) NULL, [ExcelBez] NVARCHAR(255) NULL,
+    [ExcelSpalte] INT NULL, [ArtikelBez] NVARCHAR(255) NULL, [Typ] NVARCHAR(50) NULL, [Laenge] INT NULL)
+GO
+-- Product-group mappings of the article exports (010 Export_WarGRView).
+IF OBJECT_ID(N'Artikel_Export_WarGrMapping') IS NULL
+CREATE TABLE [dbo].[Artikel_Export_WarGrMapping] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ExportVariante] NVARCHAR(50) NULL)
+GO
+-- The branches and their stock of a title (060 ArtikelDetailsFilialBestände, 091 ArtikelBase, 106, 010 Filial_EinstellungenView).
+IF OBJECT_ID(N'Artikel_Filialen') IS NULL
+CREATE TABLE [dbo].[Artikel_Filialen] ([FilialNr] INT NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(100) NULL)
+GO
+IF OBJECT_ID(N'Artikel_FilialBestände') IS NULL
+CREATE TABLE [dbo].[Artikel_FilialBestände] (
+    [FilialNr] INT NOT NULL, [ISBN] VARCHAR(20) NOT NULL, [Bestand] FLOAT NULL, [Reserviert] FLOAT NULL, [Bestellt] FLOAT NULL,
+    PRIMARY KEY ([FilialNr], [ISBN]))
+GO
+-- ISBNs collected for a batch search (105 ArtikelProcedures).
+IF OBJECT_ID(N'Artikel_ISBNStapel') IS NULL
+CREATE TABLE [dbo].[Artikel_ISBNStapel] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ISBN] VARCHAR(20) NULL)
+GO
+-- Further keys of an order line (Art 1: the delivery note number) and further data of an order
+-- (Art 1: who booked the goods in, Art 2: who ordered) (060's and 020's order lists).
+IF OBJECT_ID(N'Artikel_LieferantBestellungen_Details_SonstKeys') IS NULL
+CREATE TABLE [dbo].[Artikel_LieferantBestellungen_Details_SonstKeys] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [VorgangNr] INT NOT NULL, [LfdNr] INT NOT NULL, [Art] INT NOT NULL, [SonstKey] NVARCHAR(100) NULL)
+GO
+IF OBJECT_ID(N'Artikel_LieferantBestellungen_SonstDaten') IS NULL
+CREATE TABLE [dbo].[Artikel_LieferantBestellungen_SonstDaten] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [VorgangNr] INT NOT NULL, [Art] INT NOT NULL, [Wert] NVARCHAR(MAX) NULL)
+GO
+-- An article's prices in other currencies (105 clsBaseLiBraSArtikel, 060 ArtikelDetailsSonstWaehrung).
+IF OBJECT_ID(N'Artikel_PreiseFremdWährung') IS NULL
+CREATE TABLE [dbo].[Artikel_PreiseFremdWährung] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Artikelident] INT NOT NULL, [WKZ] NVARCHAR(10) NULL, [Preis] FLOAT NULL)
+GO
+-- An article's prices of the price groups 1 to 5 (060 ArtikelDetailsPreisgruppen, 091 ArtikelBase/ArtikelConnect).
+IF OBJECT_ID(N'Artikel_Preisgruppen') IS NULL
+CREATE TABLE [dbo].[Artikel_Preisgruppen] (
+    [Artikelident] INT NOT NULL PRIMARY KEY, [VK_Gruppe1] FLOAT NULL, [VK_Gruppe2] FLOAT NULL, [VK_Gruppe3] FLOAT NULL, [VK_Gruppe4] FLOAT NULL, [VK_Gruppe5] FLOAT NULL)
+GO
+-- Serial numbers (article keys) under which an article is found (105 ArtikelSucheSQL).
+IF OBJECT_ID(N'Artikel_SerienNr') IS NULL
+CREATE TABLE [dbo].[Artikel_SerienNr] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Artikelident] INT NOT NULL, [ArtikelKey] NVARCHAR(100) NULL)
+GO
+-- Special prices of an article from Von to Bis, and its quantity discounts (091 ArtikelConnect, 060 ArtikelDetailsStaffelrabatt).
+IF OBJECT_ID(N'Artikel_Sonderpreise') IS NULL
+CREATE TABLE [dbo].[Artikel_Sonderpreise] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Artikelident] INT NOT NULL, [Von] DATETIME NULL, [Bis] DATETIME NULL, [SonderVK] FLOAT NULL)
+GO
+IF OBJECT_ID(N'Artikel_StaffelRabatte') IS NULL
+CREATE TABLE [dbo].[Artikel_StaffelRabatte] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Artikelident] INT NOT NULL, [AbMenge] FLOAT NULL, [Rabatt] FLOAT NULL)
+GO
+-- Sales of an article (Stueck_N), its returns (R_Stueck_N) and the same in value (WStueck_N, R_WStueck_N), N = 0 this year to 4
+-- four years back (060 ArtikelDetailsGesamtumsatz/Diagrams, 091 ArtikelBase).
+IF OBJECT_ID(N'Artikel_UmsatzZahlen') IS NULL
+CREATE TABLE [dbo].[Artikel_UmsatzZahlen] (
+    [Artikelident] INT NOT NULL PRIMARY KEY,
+    [Stueck_0] FLOAT NULL, [Stueck_1] FLOAT NULL, [Stueck_2] FLOAT NULL, [Stueck_3] FLOAT NULL, [Stueck_4] FLOAT NULL,
+    [R_Stueck_0] FLOAT NULL, [R_Stueck_1] FLOAT NULL, [R_Stueck_2] FLOAT NULL, [R_Stueck_3] FLOAT NULL, [R_Stueck_4] FLOAT NULL,
+    [WStueck_0] FLOAT NULL, [WStueck_1] FLOAT NULL, [WStueck_2] FLOAT NULL, [WStueck_3] FLOAT NULL, [WStueck_4] FLOAT NULL,
+    [R_WStueck_0] FLOAT NULL, [R_WStueck_1] FLOAT NULL, [R_WStueck_2] FLOAT NULL, [R_WStueck_3] FLOAT NULL, [R_WStueck_4] FLOAT NULL)
+GO
+-- ISBN prefixes of publishers with their name, merger and distributor (105 GetVerlagsBezeichnung,
+-- 020 AdrDetailsVerlagszusammenschlüsse) and the prefixes marked as important (060 ArtikelWichtigeVerlageEintragen).
+IF OBJECT_ID(N'Artikel_Verlagszuweisung') IS NULL
+CREATE TABLE [dbo].[Artikel_Verlagszuweisung] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ISBNPräfix] NVARCHAR(20) NULL, [Bezeichnung] NVARCHAR(100) NULL,
+    [AdressGruppe] TINYINT NULL, [AdressNummer] INT NULL, [ZusammenSchluss_AdrNummer] INT NULL, [VerlagzusammenschlussBezeichnung] NVARCHAR(100) NULL,
+    [Auslieferung_AdrNummer] INT NULL)
+GO
+IF OBJECT_ID(N'Artikel_WichtigeVerlage') IS NULL
+CREATE TABLE [dbo].[Artikel_WichtigeVerlage] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ISBNPräfix] NVARCHAR(20) NULL, [Bezeichnung] NVARCHAR(100) NULL)
+GO
+-- Parameters of a goods-receipt routing step (010 WareneingangWizzardView).
+IF OBJECT_ID(N'Artikel_WareneingangWizzard_Par') IS NULL
+CREATE TABLE [dbo].[Artikel_WareneingangWizzard_Par] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [SortID] INT NOT NULL, [ParameterTyp] INT NOT NULL, [Parameter] NVARCHAR(MAX) NULL)
+GO
+-- The indexes of the product groups (060's main data page).
+IF OBJECT_ID(N'Artikel_WarGrIndex') IS NULL
+CREATE TABLE [dbo].[Artikel_WarGrIndex] ([WarGrIndex] NVARCHAR(5) NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(100) NULL)
+GO
+-- Subscriptions, their deliveries and the goods received for them (020 Adresse moves them with a new
+-- customer number, 060 ArtikelDetailsAbos lists the deliveries, 091 ArtikelBase renames the article in them).
+IF OBJECT_ID(N'BuchAbos') IS NULL
+CREATE TABLE [dbo].[BuchAbos] (
+    [Nummer] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Art] INT NULL, [Gruppe] TINYINT NULL, [KundenNummer] INT NULL, [L_KundenGruppe] TINYINT NULL,
+    [L_KundenNummer] INT NULL, [Suchname] NVARCHAR(40) NULL, [Artikelident] INT NULL, [Stueck] FLOAT NULL, [VK1] FLOAT NULL, [ErfassungsDatum] DATETIME NULL,
+    [LSDrucken] BIT NULL, [RGDrucken] BIT NULL, [Abholer] NVARCHAR(100) NULL, [Aktiv] BIT NULL)
+GO
+IF OBJECT_ID(N'BuchAbos_Vorgänge') IS NULL
+CREATE TABLE [dbo].[BuchAbos_Vorgänge] (
+    [AboNummer] INT NOT NULL, [LfdNr] INT NOT NULL, [LieferscheinDrucken] BIT NULL, [RechnungDrucken] BIT NULL, [FaelligAm] DATETIME NULL,
+    [VerarbeitetAm] DATETIME NULL, [Verarbeitet] BIT NULL, [Preis] FLOAT NULL, [Rechnungsnummer] NVARCHAR(20) NULL, [RechnungsDatum] DATETIME NULL,
+    [BearbeitungsDatum] DATETIME NULL, [Ausgabe] NVARCHAR(100) NULL, [Stueck] FLOAT NULL, [AbholscheinDrucken] BIT NULL, [AbholscheinGedruckt] BIT NULL,
+    PRIMARY KEY ([AboNummer], [LfdNr]))
+GO
+IF OBJECT_ID(N'BuchAbos_WarenEingang') IS NULL
+CREATE TABLE [dbo].[BuchAbos_WarenEingang] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [KundenNummer] INT NULL, [Artikelident] INT NULL, [MatchCode] NVARCHAR(100) NULL)
+GO
+-- Each opening of the cash drawer with its reason (075 Log).
+IF OBJECT_ID(N'Kasse_Schublade_Log') IS NULL
+CREATE TABLE [dbo].[Kasse_Schublade_Log] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Datum] DATETIME NULL, [Reason] NVARCHAR(255) NULL)
+GO
+-- The customer-service tree and its measurements (020 Adresse moves an address's nodes with a new number).
+IF OBJECT_ID(N'KD_Baum') IS NULL
+CREATE TABLE [dbo].[KD_Baum] ([BaumID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ParentID] INT NULL, [Typ] INT NULL, [ObjektID] INT NULL)
+GO
+IF OBJECT_ID(N'KD_Meßwerte') IS NULL
+CREATE TABLE [dbo].[KD_Meßwerte] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [BaumID] INT NULL)
+GO
+-- Payments on an invoice taken at the till (018 DiverseFunktionen).
+IF OBJECT_ID(N'KT_Zahlungen') IS NULL
+CREATE TABLE [dbo].[KT_Zahlungen] (
+    [Kopfnummer] INT NOT NULL, [LaufendeNummer] INT NOT NULL, [Datum] DATETIME NULL, [Betrag] FLOAT NULL, [Bemerkung] NVARCHAR(255) NULL,
+    PRIMARY KEY ([Kopfnummer], [LaufendeNummer]))
+GO
+-- Work tables of a workstation (ProgID): the batch reservation of 060 ArtikelBestellen and the
+-- articles imported last (060 ArtikelImportHistory keeps the latest 50).
+IF OBJECT_ID(N'L_SQL_ArtikelStapelReservierung_Neu') IS NULL
+CREATE TABLE [dbo].[L_SQL_ArtikelStapelReservierung_Neu] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProgID] NVARCHAR(255) NULL, [Artikelident] INT NULL)
+GO
+IF OBJECT_ID(N'L_SQL_LetzteImportierteArtikel') IS NULL
+CREATE TABLE [dbo].[L_SQL_LetzteImportierteArtikel] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProgID] NVARCHAR(255) NULL, [Artikelident] INT NULL)
+GO
+-- The VAT rates (060 ArtikelDetailsBundle: MwSt as a fraction); a fresh installation holds the German full and reduced rate.
+IF OBJECT_ID(N'MWST_Sätze') IS NULL
+CREATE TABLE [dbo].[MWST_Sätze] ([ID] INT NOT NULL PRIMARY KEY, [MwSt] FLOAT NULL)
+GO
+INSERT INTO MWST_Sätze (ID, MwSt) VALUES (1, 0.19), (2, 0.07)
+GO
+-- Till sales of articles not kept in stock, per day (018 klsDaten_Vorgänge).
+IF OBJECT_ID(N'NichtLagerUmsatzStatistik') IS NULL
+CREATE TABLE [dbo].[NichtLagerUmsatzStatistik] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Datum] DATETIME NULL, [ArtikelIdent] INT NULL, [Menge] FLOAT NULL, [MWST] NVARCHAR(5) NULL,
+    [VK] FLOAT NULL, [Vorgang] NVARCHAR(20) NULL, [KassenNr] INT NULL)
+GO
+-- The rounding tables of the own product groups (010 Warengruppen_EigeneViewModel).
+IF OBJECT_ID(N'Rundungstabelle_Kopf') IS NULL
+CREATE TABLE [dbo].[Rundungstabelle_Kopf] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(100) NULL)
+GO
+-- School-book orders, their lines and the credit of teaching aids (018 Reservierungen and
+-- klsDaten_Vorgänge at the till, 020 Adresse and AdrDSGVO).
+IF OBJECT_ID(N'Schulbuch_Kopf') IS NULL
+CREATE TABLE [dbo].[Schulbuch_Kopf] ([Nummer] NVARCHAR(20) NOT NULL PRIMARY KEY, [Gruppe] TINYINT NULL, [KundenNummer] INT NULL, [AbgeholtAm] DATETIME NULL)
+GO
+IF OBJECT_ID(N'Schulbuch_Elemente') IS NULL
+CREATE TABLE [dbo].[Schulbuch_Elemente] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [KopfNummer] NVARCHAR(20) NOT NULL, [ISBN] VARCHAR(20) NULL, [Matchcode] NVARCHAR(100) NULL, [Stueck] FLOAT NULL)
+GO
+IF OBJECT_ID(N'Schulbuch_Lehrmittel') IS NULL
+CREATE TABLE [dbo].[Schulbuch_Lehrmittel] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [SchulbuchNummer] NVARCHAR(20) NULL, [Betrag] FLOAT NULL, [Mwst] NVARCHAR(5) NULL,
+    [Bemerkung] NVARCHAR(255) NULL, [Erledigt] BIT NOT NULL DEFAULT (0))
+GO
+-- A customer's support tickets (020 AdrDetailsSupportTickets; PersonalNr: the employee address of group 4).
+IF OBJECT_ID(N'Ticket_Supporttickets') IS NULL
+CREATE TABLE [dbo].[Ticket_Supporttickets] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [KundenNr] INT NULL, [PersonalNr] INT NULL, [TicketStatus] NVARCHAR(50) NULL, [Prioritaet] NVARCHAR(50) NULL,
+    [Erstellungsdatum] DATETIME NULL, [LetzteAenderung] DATETIME NULL, [Typ] NVARCHAR(50) NULL, [Beschreibung] NVARCHAR(MAX) NULL, [Geloest] BIT NULL,
+    [SupportBemerkung] NVARCHAR(MAX) NULL)
+GO
+-- The lines of an electronic delivery note a workstation books in (105 ArtikelProcedures).
+IF OBJECT_ID(N'TMPArtikelWareneingang') IS NULL
+CREATE TABLE [dbo].[TMPArtikelWareneingang] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProgID] NVARCHAR(255) NULL, [ELSID] INT NULL)
+GO
+-- Postcodes with their places (010 vorschlagOrtPLZView, 020 AdrPLZOrt), the labels of the user fields
+-- (020's batch and selection screens, 030's data sheet), the saved extended search filters (040
+-- AdrEingrenzFilterErweitert) and an address's turnover with its view (020 Adresse statistics): as in database/Quatero.sql.
+IF OBJECT_ID(N'AdressenPLZ') IS NULL
+CREATE TABLE AdressenPLZ (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [PLZ] nvarchar(10) NULL, [Ort] nvarchar(50) NULL, [Vorwahl] nvarchar(10) NULL, [Eigen] bit NULL, [Version] float NULL)
+GO
+IF OBJECT_ID(N'AdressenUserdefBezeichnung') IS NULL
+CREATE TABLE AdressenUserdefBezeichnung (
+    [Gruppe] tinyint NOT NULL, [Nummer] int NOT NULL, [Bezeichnung] nvarchar(50) NULL,
+    PRIMARY KEY ([Gruppe], [Nummer]))
+GO
+IF OBJECT_ID(N'AdrSuchErweitertEingrenzungen') IS NULL
+CREATE TABLE AdrSuchErweitertEingrenzungen (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Global] bit NULL, [RechnerId] nvarchar(128) NULL, [Bezeichnung] nvarchar(100) NULL, [Gruppe] tinyint NULL, [UnterGruppe] int NULL,
+    [UmsatzNettoVon] float NULL, [UmsatzNettoBis] float NULL, [UmsatzDatumText] nvarchar(50) NULL,
+    [UmsatzDatumVon] datetime NULL, [UmsatzDatumBis] datetime NULL, [UmsatzInclFremd] bit NULL,
+    [FilterFeldStr1] nvarchar(max) NULL, [FilterFeldStr2] nvarchar(max) NULL, [FilterFeldStr3] nvarchar(max) NULL,
+    [FilterFeldStr4] nvarchar(max) NULL, [FilterFeldStr5] nvarchar(max) NULL, [FilterFeldStr6] nvarchar(max) NULL,
+    [SortierOptionStr1] nvarchar(max) NULL, [SortierOptionStr2] nvarchar(max) NULL,
+    [FilterInteresseStr1] nvarchar(max) NULL, [FilterInteresseStr2] nvarchar(max) NULL,
+    [FilterInteresseStr3] nvarchar(max) NULL, [FilterInteresseStr4] nvarchar(max) NULL)
+GO
+IF OBJECT_ID(N'Adressenstatistik') IS NULL
+CREATE TABLE Adressenstatistik (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AdrGruppe] tinyint NOT NULL, [AdrNummer] int NOT NULL,
+    [Datum] datetime NULL, [Quelle] int NULL, [VorgangsTyp] int NULL, [VorgangsNr] nvarchar(20) NULL, [RechnungsNr] nvarchar(20) NULL,
+    [Netto] float NULL, [Brutto] float NULL, [Bezeichnung] nvarchar(100) NULL,
+    [VerrechnungMit_AdrGruppe] tinyint NULL, [VerrechnungMit_AdrNummer] int NULL)
+GO
+CREATE VIEW AdressenStatistikView AS
+SELECT s.AdrGruppe, s.AdrNummer, s.Datum, s.Quelle, s.VorgangsTyp, s.VorgangsNr, s.RechnungsNr, s.Netto, s.Brutto, s.Bezeichnung,
+       s.ID AS StatistID, s.VerrechnungMit_AdrGruppe, s.VerrechnungMit_AdrNummer,
+       r.Zahlungsziel AS Zahlziel, DATEADD(day, ISNULL(r.Zahlungsziel, 0), r.RechDatum) AS Fällig,
+       ISNULL((SELECT SUM(b.Betrag) FROM DebiVerw_Buchungen b WHERE b.RechNr = s.RechnungsNr AND b.OPBerechnung = 1), 0) * -1 AS Offen1,
+       CASE WHEN DATEADD(day, ISNULL(r.Zahlungsziel, 0), r.RechDatum) < GETDATE()
+             AND ISNULL((SELECT SUM(b.Betrag) FROM DebiVerw_Buchungen b WHERE b.RechNr = s.RechnungsNr AND b.OPBerechnung = 1), 0) <> 0
+            THEN 1 ELSE 0 END AS Überfällig,
+       CASE WHEN ISNULL(s.VerrechnungMit_AdrNummer, 0) = 0 THEN 1 ELSE 0 END AS IstEigen,
+       ISNULL((SELECT SUM(b.Betrag) FROM DebiVerw_Buchungen b WHERE b.RechNr = s.RechnungsNr AND b.OPBerechnung = 1), 0) * -1 AS Offen,
+       CASE WHEN EXISTS (SELECT r.RechNr FROM DebiVerw_Rechnungen r WHERE r.RechNr = s.RechnungsNr AND DATEADD(day, ISNULL(r.Zahlungsziel, 0), r.RechDatum) < GETDATE())
+            THEN ISNULL((SELECT SUM(b.Betrag) FROM DebiVerw_Buchungen b WHERE b.RechNr = s.RechnungsNr AND b.OPBerechnung = 1), 0) * -1 ELSE 0 END AS FälligBetrag,
+       (SELECT COUNT(*) FROM DebiVerw_Buchungen b WHERE b.RechNr = s.RechnungsNr AND b.KontoEvrovan = 'Mahngebühr' AND b.Betrag <= 0) AS Mahnstufe
+FROM Adressenstatistik s LEFT JOIN DebiVerw_Rechnungen r ON r.RechNr = s.RechnungsNr
+GO
+-- The addresses of a form letter, per computer (020 AdrStapelSerienbrief writes them for the word processor).
+IF OBJECT_ID(N'AdressenWord') IS NULL
+CREATE TABLE [dbo].[AdressenWord] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] NVARCHAR(128) NOT NULL, [Nummer] INT NULL, [SuchName] NVARCHAR(40) NULL, [UnterGruppe] INT NULL,
+    [Anrede] NVARCHAR(50) NULL, [Anrede_Titel] NVARCHAR(50) NULL, [Name1] NVARCHAR(100) NULL, [Name2] NVARCHAR(100) NULL, [Straße] NVARCHAR(100) NULL,
+    [Land] NVARCHAR(50) NULL, [PLZ] NVARCHAR(10) NULL, [Ort] NVARCHAR(50) NULL, [Telefon] NVARCHAR(50) NULL, [Fax] NVARCHAR(50) NULL, [eMail] NVARCHAR(100) NULL,
+    [SMS] NVARCHAR(50) NULL, [Briefanrede] NVARCHAR(100) NULL, [zuHänden] NVARCHAR(100) NULL, [BankName] NVARCHAR(100) NULL, [BLZ] NVARCHAR(20) NULL,
+    [BankKontoNummer] NVARCHAR(30) NULL, [IBAN] NVARCHAR(34) NULL, [BIC] NVARCHAR(11) NULL, [SEPAMandatsreferenz] NVARCHAR(50) NULL, [KontoInhaber] NVARCHAR(100) NULL,
+    [BankeinzugText] NVARCHAR(50) NULL,
+    [Userdef1] NVARCHAR(255) NULL, [Userdef2] NVARCHAR(255) NULL, [Userdef3] NVARCHAR(255) NULL, [Userdef4] NVARCHAR(255) NULL, [Userdef5] NVARCHAR(255) NULL,
+    [Userdef6] NVARCHAR(255) NULL, [Userdef7] NVARCHAR(255) NULL, [Userdef8] NVARCHAR(255) NULL, [Userdef9] NVARCHAR(255) NULL, [Userdef10] NVARCHAR(255) NULL,
+    [Userdef11] NVARCHAR(255) NULL, [Userdef12] NVARCHAR(255) NULL, [AdrGruppe] TINYINT NULL, [AdrNummer] INT NULL, [Bemerkung] NVARCHAR(MAX) NULL)
+GO
+-- The opening, closing and payment texts (Kennung 11, 21, 31) an address chooses (020 AdrDetailsTexte), as in database/Quatero.sql.
+IF OBJECT_ID(N'VorSchlussText') IS NULL
+CREATE TABLE [dbo].[VorSchlussText] (
+    [Nummer] CHAR(5) NOT NULL, [Kennung] TINYINT NOT NULL, [Bezeichnung] VARCHAR(MAX) NULL, [Text] NTEXT NULL,
+    CONSTRAINT [PK_VorSchlussText] PRIMARY KEY ([Nummer], [Kennung]))
+GO
+-- Publisher numbers with the length of their country code (105 clsEAN, modArtikel).
+IF OBJECT_ID(N'VerlagsNummern') IS NULL
+CREATE TABLE [dbo].[VerlagsNummern] ([VerlagsNr] NVARCHAR(20) NOT NULL PRIMARY KEY, [LandKZLänge] INT NULL)
+GO
+-- Packagings for shipping (010 VerpackungenView).
+IF OBJECT_ID(N'Verpackungen') IS NULL
+CREATE TABLE [dbo].[Verpackungen] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(100) NULL, [Breite] FLOAT NULL, [Höhe] FLOAT NULL, [Tiefe] FLOAT NULL, [Gewicht] FLOAT NULL)
+GO
+-- Own product groups assigned to the KNO groups a wholesaler delivers (010 Warengruppen_ZuordnungView).
+IF OBJECT_ID(N'WarGrZuordnung_LiBraS_KNO') IS NULL
+CREATE TABLE [dbo].[WarGrZuordnung_LiBraS_KNO] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [WarGr_LiBraS] NVARCHAR(50) NULL, [VonWarGrIndexCD] NVARCHAR(10) NULL, [BisWarGrIndexCD] NVARCHAR(10) NULL,
+    [WarGrIndex_Libras] NVARCHAR(10) NULL, [WarGr_KNO] NVARCHAR(50) NULL)
+GO
