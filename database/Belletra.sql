@@ -195,12 +195,12 @@ CREATE TABLE [dbo].[Adressen] (
     [zuHänden] VARCHAR(MAX) NULL,
     [Bemerkung] TEXT NULL,
     [Anlagedatum] DATETIME NULL,
-    [Markiert] BIT NULL,
+    [Markiert] BIT NULL DEFAULT (0),
     [BankName] VARCHAR(MAX) NULL,
     [BLZ] VARCHAR(MAX) NULL,
     [BankKontoNummer] VARCHAR(MAX) NULL,
     [KontoInhaber] VARCHAR(MAX) NULL,
-    [Bankeinzung] BIT NULL,
+    [Bankeinzung] BIT NULL DEFAULT (0),
     [Bearbeiter] VARCHAR(MAX) NULL,
     [Rabatt] FLOAT NULL,
     [Zahlungsfrist] SMALLINT NULL,
@@ -214,64 +214,64 @@ CREATE TABLE [dbo].[Adressen] (
     [UmsatzSteuerID] VARCHAR(MAX) NULL,
     [SozialversicherungsNr] VARCHAR(MAX) NULL,
     [Geburtstag] DATETIME NULL,
-    [Nachricht_Bestelleingang_eMail] BIT NULL,
-    [Nachricht_Bestelleingang_SMS] BIT NULL,
-    [Nachricht_Fehlermeldung_eMail] BIT NULL,
-    [Nachricht_Fehlermeldung_SMS] BIT NULL,
-    [Nachricht_Wareneingang_eMail] BIT NULL,
-    [Nachricht_Wareneingang_SMS] BIT NULL,
+    [Nachricht_Bestelleingang_eMail] BIT NULL DEFAULT (0),
+    [Nachricht_Bestelleingang_SMS] BIT NULL DEFAULT (0),
+    [Nachricht_Fehlermeldung_eMail] BIT NULL DEFAULT (0),
+    [Nachricht_Fehlermeldung_SMS] BIT NULL DEFAULT (0),
+    [Nachricht_Wareneingang_eMail] BIT NULL DEFAULT (0),
+    [Nachricht_Wareneingang_SMS] BIT NULL DEFAULT (0),
     [VorTextNr] CHAR(255) NULL,
     [SchlussTextNr] CHAR(255) NULL,
     [ZahlBedingNr] CHAR(255) NULL,
-    [FirmenKunde] BIT NULL,
+    [FirmenKunde] BIT NULL DEFAULT (0),
     [Rechnungskopien] SMALLINT NULL,
     [AbobenachrichtigungspreisKz] SMALLINT NULL,
-    [Auto_RechnungsErstellung] BIT NULL,
+    [Auto_RechnungsErstellung] BIT NULL DEFAULT (0),
     [VerkehrsNr] VARCHAR(MAX) NULL,
     [VerlagsStammNr] NVARCHAR(MAX) NULL,
     [Verlagsauslieferung] VARCHAR(MAX) NULL,
     [Unsere Kundennummer] VARCHAR(MAX) NULL,
     [Kontaktperson] VARCHAR(MAX) NULL,
-    [BAG] SMALLINT NULL,
+    [BAG] SMALLINT NULL DEFAULT (0),
     [VersandArt] VARCHAR(MAX) NULL,
-    [Bestell_Verlagsauslieferung] BIT NULL,
+    [Bestell_Verlagsauslieferung] BIT NULL DEFAULT (0),
     [Franko ab] MONEY NULL,
-    [Könemann] BIT NULL,
+    [Könemann] BIT NULL DEFAULT (0),
     [Remissionstage] SMALLINT NULL,
-    [Kundendatenblatt_Gedruckt] BIT NULL,
+    [Kundendatenblatt_Gedruckt] BIT NULL DEFAULT (0),
     [Homepage] VARCHAR(MAX) NULL,
-    [Vormerken] BIT NULL,
-    [VNAusAdresse] BIT NULL,
+    [Vormerken] BIT NULL DEFAULT (0),
+    [VNAusAdresse] BIT NULL DEFAULT (0),
     [Bonität] SMALLINT NULL,
     [Jahresguthaben] FLOAT NULL,
     [AktuellesGuthaben] FLOAT NULL,
-    [Organschaft] BIT NULL,
+    [Organschaft] BIT NULL DEFAULT (0),
     [Letzte_Änderung] DATETIME NULL,
-    [VVAAuslieferung] BIT NULL,
-    [BestGruppieren] BIT NULL,
+    [VVAAuslieferung] BIT NULL DEFAULT (0),
+    [BestGruppieren] BIT NULL DEFAULT (0),
     [MitgliedIn] SMALLINT NULL,
     [Mitgliedsnummer] VARCHAR(MAX) NULL,
-    [Anrufen] BIT NULL,
-    [AutoBestellung] BIT NULL,
+    [Anrufen] BIT NULL DEFAULT (0),
+    [AutoBestellung] BIT NULL DEFAULT (0),
     [AutoBestellung_Zeit] DATETIME NULL,
     [FormVorlage01] SMALLINT NULL,
     [FormVorlage02] SMALLINT NULL,
     [KundenKartenNr] VARCHAR(MAX) NULL,
-    [ProPositionNeueRg] BIT NULL,
-    [LS_OhneBeschreibung] BIT NULL,
-    [KeinAbholschein] BIT NULL,
+    [ProPositionNeueRg] BIT NULL DEFAULT (0),
+    [LS_OhneBeschreibung] BIT NULL DEFAULT (0),
+    [KeinAbholschein] BIT NULL DEFAULT (0),
     [IBAN] VARCHAR(MAX) NULL,
     [BIC] VARCHAR(MAX) NULL,
-    [BücherGilde] BIT NULL,
-    [MinBestellwert] FLOAT NULL,
-    [MinBestellAnzahl] FLOAT NULL,
-    [MinBestellwertAktion] SMALLINT NULL,
-    [MinBestellAnzahlAktion] SMALLINT NULL,
-    [Kunde_deaktiv] BIT NULL,
-    [LS_MWSTSatz_Voll] FLOAT NULL,
-    [LS_MWSTSatz_halb] FLOAT NULL,
-    [MaxPosBestellMenge] FLOAT NULL,
-    [MaxPosBestellMengeAktion] SMALLINT NULL,
+    [BücherGilde] BIT NULL DEFAULT (0),
+    [MinBestellwert] FLOAT NULL DEFAULT (0),
+    [MinBestellAnzahl] FLOAT NULL DEFAULT (0),
+    [MinBestellwertAktion] SMALLINT NULL DEFAULT (0),
+    [MinBestellAnzahlAktion] SMALLINT NULL DEFAULT (0),
+    [Kunde_deaktiv] BIT NULL DEFAULT (0),
+    [LS_MWSTSatz_Voll] FLOAT NULL DEFAULT (0),
+    [LS_MWSTSatz_halb] FLOAT NULL DEFAULT (0),
+    [MaxPosBestellMenge] FLOAT NULL DEFAULT (0),
+    [MaxPosBestellMengeAktion] SMALLINT NULL DEFAULT (0),
     [AutoBestellung_ZeitSA] DATETIME NULL,
     [AuslieferungID] INT NULL,
     [ModusMinBestWert] TINYINT NULL,
@@ -300,7 +300,7 @@ CREATE TABLE [dbo].[Adressen] (
     [DSGVO_Vom] DATETIME NULL,
     [LieferscheinKopien] INT NULL,
     [FakturaTyp] INT NULL,
-    [BeiRechnungImmerPdfErstellen] INT NULL,
+    [BeiRechnungImmerPdfErstellen] INT NULL DEFAULT (1),
     [VKPreisgruppe] INT NULL,
     [VKPreisgruppenTyp] INT NULL,
     [GLN] NVARCHAR(MAX) NULL,
@@ -329,7 +329,7 @@ CREATE TABLE [dbo].[Artikel] (
     [MIN Bestand] FLOAT NULL,
     [Max Bestand] FLOAT NULL,
     [Opt Bestand] FLOAT NULL,
-    [VK] FLOAT NULL,
+    [VK] FLOAT NULL DEFAULT (0),
     [Preisinfo] VARCHAR(MAX) NULL,
     [Bestand] FLOAT NULL,
     [GesZugang] FLOAT NULL,
@@ -3055,4 +3055,615 @@ BEGIN
                  OR (@SuchFelderOption >= 1 AND ISNULL(a.Name1, N'') LIKE @SuchBegriff3) OR (@SuchFelderOption = 2 AND ISNULL(a.Name2, N'') LIKE @SuchBegriff3))) x
     ORDER BY x.Nummer
 END
+GO
+
+-- ===== issue 20: tables, columns and first rows that the LiBraS jobs read =====
+-- Bonitätsgruppen: the credit-rating levels of an address (020 AdrDetailsBonitaetsgruppen edits
+-- them, the account page's combo and 040's BonitätPictureBox show them; Sperren blocks the address).
+IF OBJECT_ID(N'Bonitätsgruppen') IS NULL
+CREATE TABLE [dbo].[Bonitätsgruppen] (
+    [Stufe] INT NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(50) NULL, [Ampelfarbe] INT NULL, [Sperren] BIT NOT NULL DEFAULT (0))
+GO
+-- AdressenBAG: the book-trade associations a supplier can belong to (056 tblAdressenBAG, 020's
+-- supplier page; Adressen.BAG holds the Nummer).
+IF OBJECT_ID(N'AdressenBAG') IS NULL
+CREATE TABLE [dbo].[AdressenBAG] (
+    [Nummer] INT NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(100) NULL, [Kuerzel] NVARCHAR(20) NULL, [Adressatentyp] NVARCHAR(50) NULL)
+GO
+-- ZugriffsRechte: the access rights of the program's users (049 ZugriffRecht, checked before the
+-- settings open); as in database/Quatero.sql, user 1 of a fresh installation has all rights.
+IF OBJECT_ID(N'ZugriffsRechte') IS NULL
+CREATE TABLE [dbo].[ZugriffsRechte] (
+    [Nummer] INT NOT NULL, [RechtID] INT NOT NULL, [Berechtigt] BIT NOT NULL DEFAULT (0),
+    PRIMARY KEY ([Nummer], [RechtID]))
+GO
+DECLARE @Recht int = 1
+WHILE @Recht <= 200
+BEGIN
+    INSERT INTO ZugriffsRechte (Nummer, RechtID, Berechtigt) VALUES (1, @Recht, 1)
+    SET @Recht = @Recht + 1
+END
+GO
+-- Währungen: the currencies (057 tblWährungen, 010's currency page, 049 Waehrung); a fresh
+-- installation holds the home currency (setting Hauswaehrung, default WKZID 1).
+IF OBJECT_ID(N'Währungen') IS NULL
+CREATE TABLE [dbo].[Währungen] (
+    [WKZID] TINYINT NOT NULL, [WKZ] VARCHAR(255) NOT NULL, [FaktorEUR] DECIMAL(18, 8) NULL, [DINWKZ] VARCHAR(1024) NOT NULL,
+    CONSTRAINT [PK_Währungen] PRIMARY KEY ([WKZ]))
+GO
+INSERT INTO Währungen (WKZID, WKZ, FaktorEUR, DINWKZ) VALUES (1, 'EUR', 1, 'EUR')
+GO
+-- The debtors' invoices and bookings, the ledger accounts and the FiBu export selection that 012's
+-- ÖffneFibu opens (093 FiBuExportEingrenzung for the debtors), as in database/Quatero.sql.
+IF OBJECT_ID(N'DebiVerw_Rechnungen') IS NULL
+CREATE TABLE DebiVerw_Rechnungen (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [RechNr] nvarchar(10) NOT NULL UNIQUE,
+    [KdNr] int NULL, [VorgNr] nvarchar(10) NULL, [RechDatum] datetime NULL, [Bankeinzug] bit NULL DEFAULT (0),
+    [RechnungVon] int NULL, [Skontoziel] smallint NULL DEFAULT (0), [Zahlungsziel] smallint NULL DEFAULT (0),
+    [Hauswährung] nvarchar(3) NULL DEFAULT ('EUR'), [Druckwährung] nvarchar(3) NULL DEFAULT ('EUR'), [Sachbearbeiter] nvarchar(30) NULL,
+    [FiBuGebucht] bit NULL DEFAULT (0), [Konto] nvarchar(12) NULL, [Kostenstelle] nvarchar(10) NULL, [UST] float NULL DEFAULT (0),
+    [ExtBemerkung] nvarchar(max) NULL, [Mahnen] bit NULL DEFAULT (1), [DruckBetrag] float NULL, [GoBDGesperrt] datetime NULL)
+GO
+IF OBJECT_ID(N'DebiVerw_Buchungen') IS NULL
+CREATE TABLE [dbo].[DebiVerw_Buchungen] (
+    [ID] INT IDENTITY(1,1) NOT NULL, [KdNr] INT NOT NULL, [VorgNr] NVARCHAR(10) NOT NULL, [RechNr] NVARCHAR(10) NOT NULL,
+    [Datum] DATETIME NOT NULL, [Betrag] DECIMAL(18, 2) NOT NULL, [KontoFiBu] NVARCHAR(MAX) NOT NULL, [KontoEvrovan] NVARCHAR(MAX) NOT NULL,
+    [Bemerkung] NVARCHAR(MAX) NULL, [OPBerechnung] BIT NOT NULL, [FiBuGebucht] BIT NOT NULL, [KST] NVARCHAR(MAX) NULL,
+    CONSTRAINT [PK_DebiVerw_Buchungen] PRIMARY KEY ([ID]))
+GO
+IF OBJECT_ID(N'Konto') IS NULL
+CREATE TABLE [dbo].[Konto] ([ID] INT IDENTITY(1,1) NOT NULL, [Konto] NVARCHAR(12) NULL, [Bezeichnung] NVARCHAR(100) NULL, CONSTRAINT [PK_Konto] PRIMARY KEY ([ID]))
+GO
+IF OBJECT_ID(N'FiBu_Konten') IS NULL
+CREATE TABLE [dbo].[FiBu_Konten] ([Konto] NVARCHAR(50) NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(255) NULL)
+GO
+IF OBJECT_ID(N'FiBu_Export_Auswahl') IS NULL
+CREATE TABLE [dbo].[FiBu_Export_Auswahl] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] NVARCHAR(50) NOT NULL, [Modul] INT NOT NULL,
+    [IDBuchTab] BIGINT NOT NULL, [Auswahl] BIT NOT NULL DEFAULT (1), [BuchDatum] DATETIME NULL, [RechNr] NVARCHAR(255) NULL,
+    [VorgNr] NVARCHAR(255) NULL, [BelegNr] NVARCHAR(255) NULL, [Kundennummer] INT NULL, [Name1] NVARCHAR(255) NULL,
+    [Konto] NVARCHAR(50) NULL, [GegenKonto] NVARCHAR(50) NULL, [KontoEvrovan] NVARCHAR(50) NULL, [Betrag] DECIMAL(18, 2) NULL,
+    [UST] FLOAT NULL, [Kostenstelle] NVARCHAR(50) NULL, [RechnungDatum] DATETIME NULL, [Bemerkung] NVARCHAR(MAX) NULL,
+    [FiBuGebucht] BIT NULL)
+GO
+-- GetFiBu_ExportEingrenzung (FiBuConnect): the debtors' bookings in the filter, chosen for this
+-- workstation's export ("%" leaves a text range open). LiBraS keeps no creditors, so @Modul 1
+-- chooses nothing.
+CREATE PROCEDURE [dbo].[GetFiBu_ExportEingrenzung] @VonAdrNummer int, @BisAdrNummer int, @VonAdrName nvarchar(255), @BisAdrName nvarchar(255),
+    @VonRechNr nvarchar(255), @BisRechNr nvarchar(255), @VonVorgNr nvarchar(255), @BisVorgNr nvarchar(255), @VonBelegNr nvarchar(255), @BisBelegNr nvarchar(255),
+    @VonKonto nvarchar(50), @BisKonto nvarchar(50), @VonGegenKonto nvarchar(50), @BisGegenKonto nvarchar(50), @VonUST float, @BisUST float,
+    @Sachbearbeiter nvarchar(255), @VonBuchDatum datetime, @BisBuchDatum datetime, @FiBuExportiert int, @RechnerID nvarchar(50), @Modul int
+AS
+BEGIN
+    SET NOCOUNT ON
+    DELETE FROM FiBu_Export_Auswahl WHERE RechnerId = @RechnerID
+    IF @Modul = 0
+        INSERT INTO FiBu_Export_Auswahl (RechnerId, Modul, IDBuchTab, BuchDatum, RechNr, VorgNr, Kundennummer, Name1, Konto, GegenKonto, KontoEvrovan, Betrag, UST, Kostenstelle, RechnungDatum, Bemerkung, FiBuGebucht)
+        SELECT @RechnerID, 0, b.ID, b.Datum, b.RechNr, b.VorgNr, b.KdNr, (SELECT MIN(a.Name1) FROM Adressen a WHERE a.Nummer = b.KdNr AND a.Gruppe = 1), b.KontoFiBu, r.Konto, b.KontoEvrovan, b.Betrag, r.UST, ISNULL(b.KST, r.Kostenstelle), r.RechDatum, b.Bemerkung, b.FiBuGebucht
+        FROM DebiVerw_Buchungen b LEFT OUTER JOIN DebiVerw_Rechnungen r ON r.RechNr = b.RechNr
+        WHERE b.KdNr BETWEEN @VonAdrNummer AND @BisAdrNummer AND b.Datum BETWEEN @VonBuchDatum AND @BisBuchDatum
+          AND (@VonRechNr = N'%' OR b.RechNr >= @VonRechNr) AND (@BisRechNr = N'%' OR b.RechNr <= @BisRechNr)
+          AND (@VonVorgNr = N'%' OR b.VorgNr >= @VonVorgNr) AND (@BisVorgNr = N'%' OR b.VorgNr <= @BisVorgNr)
+          AND (@VonKonto = N'%' OR b.KontoFiBu >= @VonKonto) AND (@BisKonto = N'%' OR b.KontoFiBu <= @BisKonto)
+          AND (@VonGegenKonto = N'%' OR r.Konto >= @VonGegenKonto) AND (@BisGegenKonto = N'%' OR r.Konto <= @BisGegenKonto)
+          AND ISNULL(r.UST, 0) BETWEEN @VonUST AND @BisUST
+          AND (ISNULL(@Sachbearbeiter, N'%') = N'%' OR r.Sachbearbeiter = @Sachbearbeiter)
+          AND (@FiBuExportiert = 2 OR b.FiBuGebucht = @FiBuExportiert)
+    SELECT * FROM FiBu_Export_Auswahl WHERE RechnerId = @RechnerID ORDER BY BuchDatum, ID
+END
+GO
+-- TMP_Artikel_SucheErgebnis: the hits of an online bibliographic search of one installation
+-- (ProgID; 105 clsCDBib and the wholesalers' APIs), linked to an article by its EAN/ISBN.
+IF OBJECT_ID(N'TMP_Artikel_SucheErgebnis') IS NULL
+CREATE TABLE [dbo].[TMP_Artikel_SucheErgebnis] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProgID] NVARCHAR(255) NULL, [Artikelident] INT NOT NULL DEFAULT (0), [EAN] VARCHAR(20) NULL)
+GO
+-- Adressen_Anschrift: an address's label written by hand (030 clsAdressEtikettDruck's AnschriftManuell).
+IF OBJECT_ID(N'Adressen_Anschrift') IS NULL
+CREATE TABLE [dbo].[Adressen_Anschrift] (
+    [KundenGruppe] TINYINT NOT NULL, [KundenNr] INT NOT NULL, [Anschrift] NVARCHAR(MAX) NULL,
+    PRIMARY KEY ([KundenGruppe], [KundenNr]))
+GO
+-- Ausgaben_Texte: the reasons of a till payout with their FiBu account and VAT code (021
+-- clsUiAuszahlungen, 030 clsKasseAusgabenDetailsDruck).
+IF OBJECT_ID(N'Ausgaben_Texte') IS NULL
+CREATE TABLE [dbo].[Ausgaben_Texte] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(100) NULL, [Fibu_Konto] NVARCHAR(20) NULL, [MwstKz] NVARCHAR(5) NULL)
+GO
+-- The columns of KleinteilKopf and Kleinteilelemente that 056's invoice data context maps
+-- (RechnungDataContext, read by the e-invoice clsERechnung that 012's sendeERechnung runs). Zeitmarke
+-- is plain binary here: the stand-in adds no rowversion column to a table that stands. The flags and
+-- amounts of Adressen that it maps as NOT NULL default to 0 in the table above.
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Bezeichnung] NVARCHAR(30) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RechnungNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [LieferscheinNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AngebotsNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Anrede] NVARCHAR(30) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Name1] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Name2] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Name3] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Strasse] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Ort] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [VorNummer] NVARCHAR(5) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [VorText] NTEXT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [SchlussNummer] NVARCHAR(5) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [SchlussText] NTEXT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [ZahlNummer] NVARCHAR(5) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [ZahlBedingung] NTEXT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [BuchnungsDatum] DATETIME NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [SachbearbeiterNummer] NVARCHAR(6) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [LS_Gedruckt] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AG_Gedruckt] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RG_Gedruckt] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Gebucht] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Konto] NVARCHAR(20) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [GegenKonto] NVARCHAR(20) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Rabatt] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Skonto] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Beschreibung] NTEXT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [KalkulationsArt] NVARCHAR(1) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [KalkulationNettoPreis] NVARCHAR(1) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [KalkulationsMulti] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [SkontoZiel] SMALLINT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [ZahlungZiel] SMALLINT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [VorgangsNummer] NVARCHAR(8) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Abgeschlossen] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Kopieren] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Bezahlt] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Preisgruppe] NVARCHAR(6) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [SammelLieferscheine] NVARCHAR(50) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Land] NVARCHAR(3) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [NettoRechnung] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AuftragsBestaetigungsNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AboNummer] INT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AboRechnungsNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AboLieferscheinNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [GesamtRabatt] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RechnungsBetrag] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AKontoRechnungsNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [SuchName] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [EuroRechnung] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Sicherheitseinbehalt] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Kennzeichen] NVARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [KM_Stand] INT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Betriebsstunden] NVARCHAR(20) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Kälte_Type] NVARCHAR(30) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Kälte_SerienNummer] NVARCHAR(20) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [ServiceOrt] NTEXT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Mängel] NTEXT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [HausWährung] SMALLINT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [DruckWährung] SMALLINT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RechnungMwst_7] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RechnungMwst_16] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Wie_Bezahlt] NVARCHAR(50) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Seriennummer] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [SeriennummerText] NVARCHAR(50) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Auftrag] INT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [BankEinzug] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Bankname] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [BLZ] NVARCHAR(10) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [BankKonto] NVARCHAR(10) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [KontoInhaber] NVARCHAR(30) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RechnungBetragMwst_0] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RechnungBetragMwst_7] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RechnungBetragMwst_16] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RGGutschriftsNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [LieferscheinBetrag] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [LieferscheinBetrag_0] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [LieferscheinBetrag_7] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [LieferscheinBetrag_16] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [ZurAnsicht] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [ZurAnsicht_Bis] DATETIME NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Sachbearbeiter] INT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Kostenstelle] NVARCHAR(30) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [InEuro] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Chef_Bemerkung] NTEXT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [FirmenBestellungsNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Gruppe] SMALLINT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_KundenNummer] INT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Anrede] NVARCHAR(20) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Name1] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Name2] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Name3] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Land] NVARCHAR(3) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Ort] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_PLZ] VARCHAR(8) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Strasse] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Anrede_Titel] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RabattBetrag] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Abo_Benachrichtigung] NTEXT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [LetzterAbgleich] DATETIME NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [LetzteBearbeitung] DATETIME NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [InternetBestellungsNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Anrede_Titel] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Suchname] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [PLZ] NVARCHAR(8) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RemissionsNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Kundendatenblatt_Gedruckt] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Lieferdatum] DATETIME NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Bestelldatum] DATETIME NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [MWSTVoll] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [MWSTHalb] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [KundenKontoGebucht] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Organschaft] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [RM_Gedruckt] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [GS_Gedruckt] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Gedruckt_Am] DATETIME NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [EPDruck4Kommastellen] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [LieferscheinRückgabeNummer] VARCHAR(15) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Anschrift] NTEXT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [L_Anschrift] NTEXT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Zeitmarke] BINARY(8) NOT NULL DEFAULT (0x0000000000000001);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [LS_OhneBeschreibung] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [IBAN] VARCHAR(34) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [BIC] VARCHAR(11) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [NichtEUKunde] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[KleinteilKopf] ADD [Mandatsreferenz] VARCHAR(20) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AT_KD_SteuerregistrierNr] VARCHAR(30) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AT_Auftragsreferenz] VARCHAR(30) NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AuftragsbestaetigungBetrag] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AuftragsbestaetigungBetrag_0] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AuftragsbestaetigungBetrag_7] FLOAT NULL;
+ALTER TABLE [dbo].[KleinteilKopf] ADD [AuftragsbestaetigungBetrag_16] FLOAT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [PositionsNummer] INT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [HKZ] NVARCHAR(4) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [BestellNummer] NVARCHAR(15) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Text1] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Text2] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Text3] NVARCHAR(40) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Langtext] NTEXT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Ek] FLOAT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Vk2] FLOAT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Multi] FLOAT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Rabatt] FLOAT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [LohnMinuten] FLOAT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Kennziffer] NVARCHAR(2) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [VonPos] INT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [BisPos] INT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Paket] NVARCHAR(1) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Kopieren] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Gedruckt] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Verarbeitet] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Mwst] NVARCHAR(1) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Gebucht] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [ReservierungsNummer] NVARCHAR(12) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [VorgangsArtikel] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [MengenEinheit] NVARCHAR(10) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Stueck Lager] FLOAT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Lager] INT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Kostenstelle] NVARCHAR(30) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Besteller] NVARCHAR(30) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Bemerkung] NVARCHAR(30) NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Sachbearbeiter] INT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Lieferant] INT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [BestandNachVK] FLOAT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [LetzterAbgleich] DATETIME NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [LetzteBearbeitung] DATETIME NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [LG_Buch_Übertragen] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Gutschein_Erstellt] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Bestellt] BIT NOT NULL DEFAULT (0);
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Zeitmarke] BINARY(8) NOT NULL DEFAULT (0x0000000000000001);
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [BestellMenge] FLOAT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [Menge_AusLager] FLOAT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [FilialNr] INT NULL;
+ALTER TABLE [dbo].[Kleinteilelemente] ADD [MwstSatz] FLOAT NULL;
+GO
+-- SArtikel_Suche: the articles under each of their EANs, the ISBN and the further EANs of
+-- Artikel_EAN (105 ArtikelSucheSQL finds a title by it before an online search adds one).
+CREATE VIEW SArtikel_Suche AS
+SELECT a.*, a.ISBN AS EAN FROM Artikel a
+UNION ALL
+SELECT a.*, e.EAN AS EAN FROM Artikel a INNER JOIN Artikel_EAN e ON e.Artikelident = a.Artikelident
+GO
+-- TMP_Artikel_LetztImportierte_verarbeiten: the articles an installation's online search took in
+-- last (105 modArtikel), numbered per ProgID, for the screens that show them.
+IF OBJECT_ID(N'TMP_Artikel_LetztImportierte_verarbeiten') IS NULL
+CREATE TABLE [dbo].[TMP_Artikel_LetztImportierte_verarbeiten] (
+    [ProgID] NVARCHAR(255) NOT NULL, [LfdNr] INT NOT NULL, [Artikelident] INT NULL, [LieferantNr] INT NULL,
+    PRIMARY KEY ([ProgID], [LfdNr]))
+GO
+-- Artikel_HistoryVerlage / Artikel_HistoryAutoren: the publisher and author names met so far (105
+-- adds a new publisher of a title it takes in; 060's main data page offers them).
+IF OBJECT_ID(N'Artikel_HistoryVerlage') IS NULL
+CREATE TABLE [dbo].[Artikel_HistoryVerlage] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [VerlagBez] NVARCHAR(255) NULL)
+GO
+IF OBJECT_ID(N'Artikel_HistoryAutoren') IS NULL
+CREATE TABLE [dbo].[Artikel_HistoryAutoren] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [AutorName] NVARCHAR(255) NULL)
+GO
+-- Tables more LiBraS jobs read (python3 ../shared/tools/missing-tables), with the columns their callers use.
+-- Publishers' distributors (105 modArtikel adds the one a title names; Adressen.AuslieferungID points at it).
+IF OBJECT_ID(N'Adressen_Auslieferungen') IS NULL
+CREATE TABLE [dbo].[Adressen_Auslieferungen] ([AuslieferungID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(100) NULL)
+GO
+-- The times at which a supplier's orders are sent (020 AdrDetailsLieferant_SendeZeiten).
+IF OBJECT_ID(N'Adressen_Lieferanten_SendeZeiten') IS NULL
+CREATE TABLE [dbo].[Adressen_Lieferanten_SendeZeiten] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [LieferantID] INT NOT NULL, [Zeit] NVARCHAR(10) NULL, [Samstag] BIT NOT NULL DEFAULT (0),
+    [PrüfenVerzögerung] INT NULL)
+GO
+-- Cost centres and further phone numbers of an address (020 Adresse moves them with a new number).
+IF OBJECT_ID(N'AdressenKostenstellen') IS NULL
+CREATE TABLE [dbo].[AdressenKostenstellen] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [AdrGruppe] TINYINT NOT NULL, [AdrNummer] INT NOT NULL, [Kostenstelle] NVARCHAR(30) NULL)
+GO
+IF OBJECT_ID(N'AdressenTelefon') IS NULL
+CREATE TABLE [dbo].[AdressenTelefon] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [AdrGruppe] TINYINT NOT NULL, [AdrNummer] INT NOT NULL, [ZeilenNr] INT NULL, [Telefon] NVARCHAR(50) NULL)
+GO
+-- Departments of the shop (010 AbteilungenView, 020's supplier page).
+IF OBJECT_ID(N'Artikel_Abteilungen') IS NULL
+CREATE TABLE [dbo].[Artikel_Abteilungen] ([AbteilungNr] INT NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(100) NULL)
+GO
+-- Changes of an article's blocked fields (060 ArtikelDetailsAuditLog).
+IF OBJECT_ID(N'Artikel_AuditLog') IS NULL
+CREATE TABLE [dbo].[Artikel_AuditLog] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Artikelident] INT NOT NULL, [Zeit] DATETIME NULL DEFAULT (GETDATE()),
+    [Matchcode_Alt] NVARCHAR(100) NULL, [Matchcode_Neu] NVARCHAR(100) NULL, [Matchcode_Blockieren_alt] BIT NULL, [Matchcode_Blockieren_neu] BIT NULL,
+    [VK_alt] FLOAT NULL, [VK_neu] FLOAT NULL, [VK_Blockieren_alt] BIT NULL, [VK_Blockieren_neu] BIT NULL,
+    [Warengruppe_alt] NVARCHAR(50) NULL, [Warengruppe_Neu] NVARCHAR(50) NULL, [Warengruppe_Blockieren_alt] BIT NULL, [Warengruppe_Blockieren_neu] BIT NULL,
+    [Verlag_Alt] NVARCHAR(100) NULL, [Verlag_neu] NVARCHAR(100) NULL, [Verlag_Blockieren_alt] BIT NULL, [Verlag_Blockieren_neu] BIT NULL)
+GO
+-- Reasons for breaking off an order (010 ArtikelBestellAbbruchView).
+IF OBJECT_ID(N'Artikel_BestellAbbruch_Kopf') IS NULL
+CREATE TABLE [dbo].[Artikel_BestellAbbruch_Kopf] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Beschreibung] NVARCHAR(255) NULL, [WeitereOptionen] NVARCHAR(MAX) NULL)
+GO
+-- Free settings rows of the bibliographic sources, Feld2 naming the source (010 AnablitzView).
+IF OBJECT_ID(N'Artikel_Biblo') IS NULL
+CREATE TABLE [dbo].[Artikel_Biblo] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Feld2] NVARCHAR(255) NULL)
+GO
+-- The articles chosen for a label print (060 Artikel, ArtikelEtikettDruck).
+IF OBJECT_ID(N'Artikel_DruckStapel') IS NULL
+CREATE TABLE [dbo].[Artikel_DruckStapel] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Artikelident] INT NOT NULL)
+GO
+-- The column assignments of an Excel article import (060 Artikel_Import), per ImportTyp.
+IF OBJECT_ID(N'Artikel_ExcelMitZuweisung') IS NULL
+CREATE TABLE [dbo].[Artikel_ExcelMitZuweisung] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ImportTyp] INT NOT NULL, [Bezeichnung] NVARCHAR(100) NULL, [ExcelBez] NVARCHAR(255) NULL,
+    [ExcelSpalte] INT NULL, [ArtikelBez] NVARCHAR(255) NULL, [Typ] NVARCHAR(50) NULL, [Laenge] INT NULL)
+GO
+-- Product-group mappings of the article exports (010 Export_WarGRView).
+IF OBJECT_ID(N'Artikel_Export_WarGrMapping') IS NULL
+CREATE TABLE [dbo].[Artikel_Export_WarGrMapping] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ExportVariante] NVARCHAR(50) NULL)
+GO
+-- The branches and their stock of a title (060 ArtikelDetailsFilialBestände, 091 ArtikelBase, 106, 010 Filial_EinstellungenView).
+IF OBJECT_ID(N'Artikel_Filialen') IS NULL
+CREATE TABLE [dbo].[Artikel_Filialen] ([FilialNr] INT NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(100) NULL)
+GO
+IF OBJECT_ID(N'Artikel_FilialBestände') IS NULL
+CREATE TABLE [dbo].[Artikel_FilialBestände] (
+    [FilialNr] INT NOT NULL, [ISBN] VARCHAR(20) NOT NULL, [Bestand] FLOAT NULL, [Reserviert] FLOAT NULL, [Bestellt] FLOAT NULL,
+    PRIMARY KEY ([FilialNr], [ISBN]))
+GO
+-- ISBNs collected for a batch search (105 ArtikelProcedures).
+IF OBJECT_ID(N'Artikel_ISBNStapel') IS NULL
+CREATE TABLE [dbo].[Artikel_ISBNStapel] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ISBN] VARCHAR(20) NULL)
+GO
+-- Further keys of an order line (Art 1: the delivery note number) and further data of an order
+-- (Art 1: who booked the goods in, Art 2: who ordered) (060's and 020's order lists).
+IF OBJECT_ID(N'Artikel_LieferantBestellungen_Details_SonstKeys') IS NULL
+CREATE TABLE [dbo].[Artikel_LieferantBestellungen_Details_SonstKeys] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [VorgangNr] INT NOT NULL, [LfdNr] INT NOT NULL, [Art] INT NOT NULL, [SonstKey] NVARCHAR(100) NULL)
+GO
+IF OBJECT_ID(N'Artikel_LieferantBestellungen_SonstDaten') IS NULL
+CREATE TABLE [dbo].[Artikel_LieferantBestellungen_SonstDaten] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [VorgangNr] INT NOT NULL, [Art] INT NOT NULL, [Wert] NVARCHAR(MAX) NULL)
+GO
+-- An article's prices in other currencies (105 clsBaseLiBraSArtikel, 060 ArtikelDetailsSonstWaehrung).
+IF OBJECT_ID(N'Artikel_PreiseFremdWährung') IS NULL
+CREATE TABLE [dbo].[Artikel_PreiseFremdWährung] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Artikelident] INT NOT NULL, [WKZ] NVARCHAR(10) NULL, [Preis] FLOAT NULL)
+GO
+-- An article's prices of the price groups 1 to 5 (060 ArtikelDetailsPreisgruppen, 091 ArtikelBase/ArtikelConnect).
+IF OBJECT_ID(N'Artikel_Preisgruppen') IS NULL
+CREATE TABLE [dbo].[Artikel_Preisgruppen] (
+    [Artikelident] INT NOT NULL PRIMARY KEY, [VK_Gruppe1] FLOAT NULL, [VK_Gruppe2] FLOAT NULL, [VK_Gruppe3] FLOAT NULL, [VK_Gruppe4] FLOAT NULL, [VK_Gruppe5] FLOAT NULL)
+GO
+-- Serial numbers (article keys) under which an article is found (105 ArtikelSucheSQL).
+IF OBJECT_ID(N'Artikel_SerienNr') IS NULL
+CREATE TABLE [dbo].[Artikel_SerienNr] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Artikelident] INT NOT NULL, [ArtikelKey] NVARCHAR(100) NULL)
+GO
+-- Special prices of an article from Von to Bis, and its quantity discounts (091 ArtikelConnect, 060 ArtikelDetailsStaffelrabatt).
+IF OBJECT_ID(N'Artikel_Sonderpreise') IS NULL
+CREATE TABLE [dbo].[Artikel_Sonderpreise] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Artikelident] INT NOT NULL, [Von] DATETIME NULL, [Bis] DATETIME NULL, [SonderVK] FLOAT NULL)
+GO
+IF OBJECT_ID(N'Artikel_StaffelRabatte') IS NULL
+CREATE TABLE [dbo].[Artikel_StaffelRabatte] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Artikelident] INT NOT NULL, [AbMenge] FLOAT NULL, [Rabatt] FLOAT NULL)
+GO
+-- Sales of an article (Stueck_N), its returns (R_Stueck_N) and the same in value (WStueck_N, R_WStueck_N), N = 0 this year to 4
+-- four years back (060 ArtikelDetailsGesamtumsatz/Diagrams, 091 ArtikelBase).
+IF OBJECT_ID(N'Artikel_UmsatzZahlen') IS NULL
+CREATE TABLE [dbo].[Artikel_UmsatzZahlen] (
+    [Artikelident] INT NOT NULL PRIMARY KEY,
+    [Stueck_0] FLOAT NULL, [Stueck_1] FLOAT NULL, [Stueck_2] FLOAT NULL, [Stueck_3] FLOAT NULL, [Stueck_4] FLOAT NULL,
+    [R_Stueck_0] FLOAT NULL, [R_Stueck_1] FLOAT NULL, [R_Stueck_2] FLOAT NULL, [R_Stueck_3] FLOAT NULL, [R_Stueck_4] FLOAT NULL,
+    [WStueck_0] FLOAT NULL, [WStueck_1] FLOAT NULL, [WStueck_2] FLOAT NULL, [WStueck_3] FLOAT NULL, [WStueck_4] FLOAT NULL,
+    [R_WStueck_0] FLOAT NULL, [R_WStueck_1] FLOAT NULL, [R_WStueck_2] FLOAT NULL, [R_WStueck_3] FLOAT NULL, [R_WStueck_4] FLOAT NULL)
+GO
+-- ISBN prefixes of publishers with their name, merger and distributor (105 GetVerlagsBezeichnung,
+-- 020 AdrDetailsVerlagszusammenschlüsse) and the prefixes marked as important (060 ArtikelWichtigeVerlageEintragen).
+IF OBJECT_ID(N'Artikel_Verlagszuweisung') IS NULL
+CREATE TABLE [dbo].[Artikel_Verlagszuweisung] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ISBNPräfix] NVARCHAR(20) NULL, [Bezeichnung] NVARCHAR(100) NULL,
+    [AdressGruppe] TINYINT NULL, [AdressNummer] INT NULL, [ZusammenSchluss_AdrNummer] INT NULL, [VerlagzusammenschlussBezeichnung] NVARCHAR(100) NULL,
+    [Auslieferung_AdrNummer] INT NULL)
+GO
+IF OBJECT_ID(N'Artikel_WichtigeVerlage') IS NULL
+CREATE TABLE [dbo].[Artikel_WichtigeVerlage] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ISBNPräfix] NVARCHAR(20) NULL, [Bezeichnung] NVARCHAR(100) NULL)
+GO
+-- Parameters of a goods-receipt routing step (010 WareneingangWizzardView).
+IF OBJECT_ID(N'Artikel_WareneingangWizzard_Par') IS NULL
+CREATE TABLE [dbo].[Artikel_WareneingangWizzard_Par] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [SortID] INT NOT NULL, [ParameterTyp] INT NOT NULL, [Parameter] NVARCHAR(MAX) NULL)
+GO
+-- The indexes of the product groups (060's main data page).
+IF OBJECT_ID(N'Artikel_WarGrIndex') IS NULL
+CREATE TABLE [dbo].[Artikel_WarGrIndex] ([WarGrIndex] NVARCHAR(5) NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(100) NULL)
+GO
+-- Subscriptions, their deliveries and the goods received for them (020 Adresse moves them with a new
+-- customer number, 060 ArtikelDetailsAbos lists the deliveries, 091 ArtikelBase renames the article in them).
+IF OBJECT_ID(N'BuchAbos') IS NULL
+CREATE TABLE [dbo].[BuchAbos] (
+    [Nummer] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Art] INT NULL, [Gruppe] TINYINT NULL, [KundenNummer] INT NULL, [L_KundenGruppe] TINYINT NULL,
+    [L_KundenNummer] INT NULL, [Suchname] NVARCHAR(40) NULL, [Artikelident] INT NULL, [Stueck] FLOAT NULL, [VK1] FLOAT NULL, [ErfassungsDatum] DATETIME NULL,
+    [LSDrucken] BIT NULL, [RGDrucken] BIT NULL, [Abholer] NVARCHAR(100) NULL, [Aktiv] BIT NULL)
+GO
+IF OBJECT_ID(N'BuchAbos_Vorgänge') IS NULL
+CREATE TABLE [dbo].[BuchAbos_Vorgänge] (
+    [AboNummer] INT NOT NULL, [LfdNr] INT NOT NULL, [LieferscheinDrucken] BIT NULL, [RechnungDrucken] BIT NULL, [FaelligAm] DATETIME NULL,
+    [VerarbeitetAm] DATETIME NULL, [Verarbeitet] BIT NULL, [Preis] FLOAT NULL, [Rechnungsnummer] NVARCHAR(20) NULL, [RechnungsDatum] DATETIME NULL,
+    [BearbeitungsDatum] DATETIME NULL, [Ausgabe] NVARCHAR(100) NULL, [Stueck] FLOAT NULL, [AbholscheinDrucken] BIT NULL, [AbholscheinGedruckt] BIT NULL,
+    PRIMARY KEY ([AboNummer], [LfdNr]))
+GO
+IF OBJECT_ID(N'BuchAbos_WarenEingang') IS NULL
+CREATE TABLE [dbo].[BuchAbos_WarenEingang] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [KundenNummer] INT NULL, [Artikelident] INT NULL, [MatchCode] NVARCHAR(100) NULL)
+GO
+-- Each opening of the cash drawer with its reason (075 Log).
+IF OBJECT_ID(N'Kasse_Schublade_Log') IS NULL
+CREATE TABLE [dbo].[Kasse_Schublade_Log] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Datum] DATETIME NULL, [Reason] NVARCHAR(255) NULL)
+GO
+-- The customer-service tree and its measurements (020 Adresse moves an address's nodes with a new number).
+IF OBJECT_ID(N'KD_Baum') IS NULL
+CREATE TABLE [dbo].[KD_Baum] ([BaumID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ParentID] INT NULL, [Typ] INT NULL, [ObjektID] INT NULL)
+GO
+IF OBJECT_ID(N'KD_Meßwerte') IS NULL
+CREATE TABLE [dbo].[KD_Meßwerte] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [BaumID] INT NULL)
+GO
+-- Payments on an invoice taken at the till (018 DiverseFunktionen).
+IF OBJECT_ID(N'KT_Zahlungen') IS NULL
+CREATE TABLE [dbo].[KT_Zahlungen] (
+    [Kopfnummer] INT NOT NULL, [LaufendeNummer] INT NOT NULL, [Datum] DATETIME NULL, [Betrag] FLOAT NULL, [Bemerkung] NVARCHAR(255) NULL,
+    PRIMARY KEY ([Kopfnummer], [LaufendeNummer]))
+GO
+-- Work tables of a workstation (ProgID): the batch reservation of 060 ArtikelBestellen and the
+-- articles imported last (060 ArtikelImportHistory keeps the latest 50).
+IF OBJECT_ID(N'L_SQL_ArtikelStapelReservierung_Neu') IS NULL
+CREATE TABLE [dbo].[L_SQL_ArtikelStapelReservierung_Neu] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProgID] NVARCHAR(255) NULL, [Artikelident] INT NULL)
+GO
+IF OBJECT_ID(N'L_SQL_LetzteImportierteArtikel') IS NULL
+CREATE TABLE [dbo].[L_SQL_LetzteImportierteArtikel] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProgID] NVARCHAR(255) NULL, [Artikelident] INT NULL)
+GO
+-- The VAT rates (060 ArtikelDetailsBundle: MwSt as a fraction); a fresh installation holds the German full and reduced rate.
+IF OBJECT_ID(N'MWST_Sätze') IS NULL
+CREATE TABLE [dbo].[MWST_Sätze] ([ID] INT NOT NULL PRIMARY KEY, [MwSt] FLOAT NULL)
+GO
+INSERT INTO MWST_Sätze (ID, MwSt) VALUES (1, 0.19), (2, 0.07)
+GO
+-- Till sales of articles not kept in stock, per day (018 klsDaten_Vorgänge).
+IF OBJECT_ID(N'NichtLagerUmsatzStatistik') IS NULL
+CREATE TABLE [dbo].[NichtLagerUmsatzStatistik] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Datum] DATETIME NULL, [ArtikelIdent] INT NULL, [Menge] FLOAT NULL, [MWST] NVARCHAR(5) NULL,
+    [VK] FLOAT NULL, [Vorgang] NVARCHAR(20) NULL, [KassenNr] INT NULL)
+GO
+-- The rounding tables of the own product groups (010 Warengruppen_EigeneViewModel).
+IF OBJECT_ID(N'Rundungstabelle_Kopf') IS NULL
+CREATE TABLE [dbo].[Rundungstabelle_Kopf] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(100) NULL)
+GO
+-- School-book orders, their lines and the credit of teaching aids (018 Reservierungen and
+-- klsDaten_Vorgänge at the till, 020 Adresse and AdrDSGVO).
+IF OBJECT_ID(N'Schulbuch_Kopf') IS NULL
+CREATE TABLE [dbo].[Schulbuch_Kopf] ([Nummer] NVARCHAR(20) NOT NULL PRIMARY KEY, [Gruppe] TINYINT NULL, [KundenNummer] INT NULL, [AbgeholtAm] DATETIME NULL)
+GO
+IF OBJECT_ID(N'Schulbuch_Elemente') IS NULL
+CREATE TABLE [dbo].[Schulbuch_Elemente] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [KopfNummer] NVARCHAR(20) NOT NULL, [ISBN] VARCHAR(20) NULL, [Matchcode] NVARCHAR(100) NULL, [Stueck] FLOAT NULL)
+GO
+IF OBJECT_ID(N'Schulbuch_Lehrmittel') IS NULL
+CREATE TABLE [dbo].[Schulbuch_Lehrmittel] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [SchulbuchNummer] NVARCHAR(20) NULL, [Betrag] FLOAT NULL, [Mwst] NVARCHAR(5) NULL,
+    [Bemerkung] NVARCHAR(255) NULL, [Erledigt] BIT NOT NULL DEFAULT (0))
+GO
+-- A customer's support tickets (020 AdrDetailsSupportTickets; PersonalNr: the employee address of group 4).
+IF OBJECT_ID(N'Ticket_Supporttickets') IS NULL
+CREATE TABLE [dbo].[Ticket_Supporttickets] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [KundenNr] INT NULL, [PersonalNr] INT NULL, [TicketStatus] NVARCHAR(50) NULL, [Prioritaet] NVARCHAR(50) NULL,
+    [Erstellungsdatum] DATETIME NULL, [LetzteAenderung] DATETIME NULL, [Typ] NVARCHAR(50) NULL, [Beschreibung] NVARCHAR(MAX) NULL, [Geloest] BIT NULL,
+    [SupportBemerkung] NVARCHAR(MAX) NULL)
+GO
+-- The lines of an electronic delivery note a workstation books in (105 ArtikelProcedures).
+IF OBJECT_ID(N'TMPArtikelWareneingang') IS NULL
+CREATE TABLE [dbo].[TMPArtikelWareneingang] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ProgID] NVARCHAR(255) NULL, [ELSID] INT NULL)
+GO
+-- Postcodes with their places (010 vorschlagOrtPLZView, 020 AdrPLZOrt), the labels of the user fields
+-- (020's batch and selection screens, 030's data sheet), the saved extended search filters (040
+-- AdrEingrenzFilterErweitert) and an address's turnover with its view (020 Adresse statistics): as in database/Quatero.sql.
+IF OBJECT_ID(N'AdressenPLZ') IS NULL
+CREATE TABLE AdressenPLZ (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [PLZ] nvarchar(10) NULL, [Ort] nvarchar(50) NULL, [Vorwahl] nvarchar(10) NULL, [Eigen] bit NULL, [Version] float NULL)
+GO
+IF OBJECT_ID(N'AdressenUserdefBezeichnung') IS NULL
+CREATE TABLE AdressenUserdefBezeichnung (
+    [Gruppe] tinyint NOT NULL, [Nummer] int NOT NULL, [Bezeichnung] nvarchar(50) NULL,
+    PRIMARY KEY ([Gruppe], [Nummer]))
+GO
+IF OBJECT_ID(N'AdrSuchErweitertEingrenzungen') IS NULL
+CREATE TABLE AdrSuchErweitertEingrenzungen (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Global] bit NULL, [RechnerId] nvarchar(128) NULL, [Bezeichnung] nvarchar(100) NULL, [Gruppe] tinyint NULL, [UnterGruppe] int NULL,
+    [UmsatzNettoVon] float NULL, [UmsatzNettoBis] float NULL, [UmsatzDatumText] nvarchar(50) NULL,
+    [UmsatzDatumVon] datetime NULL, [UmsatzDatumBis] datetime NULL, [UmsatzInclFremd] bit NULL,
+    [FilterFeldStr1] nvarchar(max) NULL, [FilterFeldStr2] nvarchar(max) NULL, [FilterFeldStr3] nvarchar(max) NULL,
+    [FilterFeldStr4] nvarchar(max) NULL, [FilterFeldStr5] nvarchar(max) NULL, [FilterFeldStr6] nvarchar(max) NULL,
+    [SortierOptionStr1] nvarchar(max) NULL, [SortierOptionStr2] nvarchar(max) NULL,
+    [FilterInteresseStr1] nvarchar(max) NULL, [FilterInteresseStr2] nvarchar(max) NULL,
+    [FilterInteresseStr3] nvarchar(max) NULL, [FilterInteresseStr4] nvarchar(max) NULL)
+GO
+IF OBJECT_ID(N'Adressenstatistik') IS NULL
+CREATE TABLE Adressenstatistik (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [AdrGruppe] tinyint NOT NULL, [AdrNummer] int NOT NULL,
+    [Datum] datetime NULL, [Quelle] int NULL, [VorgangsTyp] int NULL, [VorgangsNr] nvarchar(20) NULL, [RechnungsNr] nvarchar(20) NULL,
+    [Netto] float NULL, [Brutto] float NULL, [Bezeichnung] nvarchar(100) NULL,
+    [VerrechnungMit_AdrGruppe] tinyint NULL, [VerrechnungMit_AdrNummer] int NULL)
+GO
+CREATE VIEW AdressenStatistikView AS
+SELECT s.AdrGruppe, s.AdrNummer, s.Datum, s.Quelle, s.VorgangsTyp, s.VorgangsNr, s.RechnungsNr, s.Netto, s.Brutto, s.Bezeichnung,
+       s.ID AS StatistID, s.VerrechnungMit_AdrGruppe, s.VerrechnungMit_AdrNummer,
+       r.Zahlungsziel AS Zahlziel, DATEADD(day, ISNULL(r.Zahlungsziel, 0), r.RechDatum) AS Fällig,
+       ISNULL((SELECT SUM(b.Betrag) FROM DebiVerw_Buchungen b WHERE b.RechNr = s.RechnungsNr AND b.OPBerechnung = 1), 0) * -1 AS Offen1,
+       CASE WHEN DATEADD(day, ISNULL(r.Zahlungsziel, 0), r.RechDatum) < GETDATE()
+             AND ISNULL((SELECT SUM(b.Betrag) FROM DebiVerw_Buchungen b WHERE b.RechNr = s.RechnungsNr AND b.OPBerechnung = 1), 0) <> 0
+            THEN 1 ELSE 0 END AS Überfällig,
+       CASE WHEN ISNULL(s.VerrechnungMit_AdrNummer, 0) = 0 THEN 1 ELSE 0 END AS IstEigen,
+       ISNULL((SELECT SUM(b.Betrag) FROM DebiVerw_Buchungen b WHERE b.RechNr = s.RechnungsNr AND b.OPBerechnung = 1), 0) * -1 AS Offen,
+       CASE WHEN EXISTS (SELECT r.RechNr FROM DebiVerw_Rechnungen r WHERE r.RechNr = s.RechnungsNr AND DATEADD(day, ISNULL(r.Zahlungsziel, 0), r.RechDatum) < GETDATE())
+            THEN ISNULL((SELECT SUM(b.Betrag) FROM DebiVerw_Buchungen b WHERE b.RechNr = s.RechnungsNr AND b.OPBerechnung = 1), 0) * -1 ELSE 0 END AS FälligBetrag,
+       (SELECT COUNT(*) FROM DebiVerw_Buchungen b WHERE b.RechNr = s.RechnungsNr AND b.KontoEvrovan = 'Mahngebühr' AND b.Betrag <= 0) AS Mahnstufe
+FROM Adressenstatistik s LEFT JOIN DebiVerw_Rechnungen r ON r.RechNr = s.RechnungsNr
+GO
+-- The addresses of a form letter, per computer (020 AdrStapelSerienbrief writes them for the word processor).
+IF OBJECT_ID(N'AdressenWord') IS NULL
+CREATE TABLE [dbo].[AdressenWord] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] NVARCHAR(128) NOT NULL, [Nummer] INT NULL, [SuchName] NVARCHAR(40) NULL, [UnterGruppe] INT NULL,
+    [Anrede] NVARCHAR(50) NULL, [Anrede_Titel] NVARCHAR(50) NULL, [Name1] NVARCHAR(100) NULL, [Name2] NVARCHAR(100) NULL, [Straße] NVARCHAR(100) NULL,
+    [Land] NVARCHAR(50) NULL, [PLZ] NVARCHAR(10) NULL, [Ort] NVARCHAR(50) NULL, [Telefon] NVARCHAR(50) NULL, [Fax] NVARCHAR(50) NULL, [eMail] NVARCHAR(100) NULL,
+    [SMS] NVARCHAR(50) NULL, [Briefanrede] NVARCHAR(100) NULL, [zuHänden] NVARCHAR(100) NULL, [BankName] NVARCHAR(100) NULL, [BLZ] NVARCHAR(20) NULL,
+    [BankKontoNummer] NVARCHAR(30) NULL, [IBAN] NVARCHAR(34) NULL, [BIC] NVARCHAR(11) NULL, [SEPAMandatsreferenz] NVARCHAR(50) NULL, [KontoInhaber] NVARCHAR(100) NULL,
+    [BankeinzugText] NVARCHAR(50) NULL,
+    [Userdef1] NVARCHAR(255) NULL, [Userdef2] NVARCHAR(255) NULL, [Userdef3] NVARCHAR(255) NULL, [Userdef4] NVARCHAR(255) NULL, [Userdef5] NVARCHAR(255) NULL,
+    [Userdef6] NVARCHAR(255) NULL, [Userdef7] NVARCHAR(255) NULL, [Userdef8] NVARCHAR(255) NULL, [Userdef9] NVARCHAR(255) NULL, [Userdef10] NVARCHAR(255) NULL,
+    [Userdef11] NVARCHAR(255) NULL, [Userdef12] NVARCHAR(255) NULL, [AdrGruppe] TINYINT NULL, [AdrNummer] INT NULL, [Bemerkung] NVARCHAR(MAX) NULL)
+GO
+-- The opening, closing and payment texts (Kennung 11, 21, 31) an address chooses (020 AdrDetailsTexte), as in database/Quatero.sql.
+IF OBJECT_ID(N'VorSchlussText') IS NULL
+CREATE TABLE [dbo].[VorSchlussText] (
+    [Nummer] CHAR(5) NOT NULL, [Kennung] TINYINT NOT NULL, [Bezeichnung] VARCHAR(MAX) NULL, [Text] NTEXT NULL,
+    CONSTRAINT [PK_VorSchlussText] PRIMARY KEY ([Nummer], [Kennung]))
+GO
+-- Publisher numbers with the length of their country code (105 clsEAN, modArtikel).
+IF OBJECT_ID(N'VerlagsNummern') IS NULL
+CREATE TABLE [dbo].[VerlagsNummern] ([VerlagsNr] NVARCHAR(20) NOT NULL PRIMARY KEY, [LandKZLänge] INT NULL)
+GO
+-- Packagings for shipping (010 VerpackungenView).
+IF OBJECT_ID(N'Verpackungen') IS NULL
+CREATE TABLE [dbo].[Verpackungen] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] NVARCHAR(100) NULL, [Breite] FLOAT NULL, [Höhe] FLOAT NULL, [Tiefe] FLOAT NULL, [Gewicht] FLOAT NULL)
+GO
+-- Own product groups assigned to the KNO groups a wholesaler delivers (010 Warengruppen_ZuordnungView).
+IF OBJECT_ID(N'WarGrZuordnung_LiBraS_KNO') IS NULL
+CREATE TABLE [dbo].[WarGrZuordnung_LiBraS_KNO] (
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [WarGr_LiBraS] NVARCHAR(50) NULL, [VonWarGrIndexCD] NVARCHAR(10) NULL, [BisWarGrIndexCD] NVARCHAR(10) NULL,
+    [WarGrIndex_Libras] NVARCHAR(10) NULL, [WarGr_KNO] NVARCHAR(50) NULL)
 GO
