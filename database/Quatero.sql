@@ -10600,3 +10600,13 @@ IF OBJECT_ID(N'dbo.ArtikelEigeneTexte') IS NULL
 CREATE TABLE [dbo].[ArtikelEigeneTexte] ([Nummer] INT NOT NULL PRIMARY KEY, [Bezeichnung] VARCHAR(255) NULL, [Bestellnummer] VARCHAR(255) NULL,
     [Text1] VARCHAR(255) NULL, [Text2] VARCHAR(255) NULL, [TextFeld] VARCHAR(MAX) NULL)
 GO
+
+-- ===== issue 24 (creditors, dunning, ELO filing, print engine, orders, letters): begin =====
+-- The order statuses' texts (Auftrag_Status), as 049's evrovanProjektauftrag.AB_GetStringFromStatus
+-- names them: the search list (055) and the status choice read them from this table.
+IF NOT EXISTS (SELECT 1 FROM Auftrag_Status)
+INSERT INTO Auftrag_Status (StatusNr, StatusText) VALUES (10, N'Blankett'), (20, N'Angebot'), (30, N'Materialbedarf'),
+    (40, N'Auftrag'), (50, N'Lieferschein'), (60, N'Abschlagrechnung'), (70, N'Schlussrechnung'), (80, N'Gutschrift'),
+    (90, N'Bestellung'), (100, N'Regierechnung'), (110, N'Sammelrechnung'), (120, N'Wartungsrechnung')
+GO
+-- ===== issue 24: end =====

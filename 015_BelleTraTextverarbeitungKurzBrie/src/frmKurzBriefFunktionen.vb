@@ -224,6 +224,8 @@ Partial Public Class frmKurzBrief
             cmd.Parameters.AddWithValue("@GedrucktAm", Date.Now)
             cmd.Parameters.AddWithValue("@BriefID", CInt(txtID.Text))
             cmd.ExecuteNonQuery()
+            ' Read back, as 003's setGedruckAM does (RefreshFelder): the adapter compares gedrucktam when the letter is saved again.
+            BriefLaden(CInt(txtID.Text))
         End If
     End Sub
 

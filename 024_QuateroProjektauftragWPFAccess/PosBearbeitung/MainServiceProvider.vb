@@ -49,6 +49,16 @@ Public Class MainServiceProvider
         If AdrProjekt <> 0 Then Projekt.AdrBaustelle = AdrProjekt
         If AdrPostanschrift <> 0 Then Projekt.AdrAuftragAnschrift = AdrPostanschrift
         TA.Update(Projekt)
+        ' The customer (21) and postal address (22) stand with the order (Auftrag_Adr), as its window stores them on
+        ' loading it (clsAuftragAdresse.ReadFromAdresse); the search by name reads them there.
+        For Each Adr In {New With {.Gruppe = 21, .Nummer = Kundennummer}, New With {.Gruppe = 22, .Nummer = If(AdrPostanschrift <> 0, AdrPostanschrift, Kundennummer)}}
+            Dim Ins As New SqlClient.SqlCommand("INSERT INTO Auftrag_Adr (Gruppe, AuftragNr, SuchName, Anrede, Name1, Name2, Straße, Land, PLZ, Ort, Telefon, Fax, zuHänden, eMail, Handy, AuftragStatus, SonstKey, AdrGruppe, AdrNummer)" &
+                " SELECT @Gruppe, @AuftragNr, SuchName, Anrede, Name1, Name2, Straße, Land, PLZ, Ort, Telefon, Fax, zuHänden, eMail, Handy, 0, '', 1, Nummer FROM Adressen WHERE Gruppe = 1 AND Nummer = @Nummer", SqlConnect.GetSqlCon)
+            Ins.Parameters.AddWithValue("@Gruppe", Adr.Gruppe)
+            Ins.Parameters.AddWithValue("@AuftragNr", AuftragNr)
+            Ins.Parameters.AddWithValue("@Nummer", Adr.Nummer)
+            Ins.ExecuteNonQuery()
+        Next
         If ArtikelAusUGSÜbernehmen Then ArtikelUGSUebernehmen(AuftragNr, ZielStatus)
         Return AuftragNr
     End Function

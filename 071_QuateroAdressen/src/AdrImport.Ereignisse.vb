@@ -346,6 +346,15 @@ Partial Public Class AdrImport
             End If
             Adr.UnterGruppe = Profil.Feld_Untergruppe
             If Adr.Speichern() Then Anzahl += 1
+            ' Speichern keeps the stored web site and remarks; the file's are written here.
+            Dim Bem = AdrConnect.SqlConnector.CreateSqlCommand
+            Bem.CommandText = "UPDATE Adressen SET Website=@Website, Bemerkung=@Bemerkung, SonderBemerkung=@SonderBemerkung WHERE Nummer=@Nummer AND Gruppe=@Gruppe"
+            Bem.Parameters.AddWithValue("@Website", Adr.Website)
+            Bem.Parameters.AddWithValue("@Bemerkung", Adr.InterneBemerkung)
+            Bem.Parameters.AddWithValue("@SonderBemerkung", Adr.ExterneBemerkung)
+            Bem.Parameters.AddWithValue("@Nummer", Adr.Nummer)
+            Bem.Parameters.AddWithValue("@Gruppe", CInt(AdrGruppe.Kunde))
+            Bem.ExecuteNonQuery()
             r("Auswahl") = False
         Next
         Return Anzahl

@@ -41,6 +41,8 @@ Public Class KrediVerw
         Menü.Items.Add(Listen)
         Menü.Items.Add("Einstellungen", Nothing, Sub() EinstellungenÖffnen())
         Me.Controls.Add(Menü)
+        ' Room for the largest view, the open items (Krediuebersicht), below the toolbar.
+        Me.ClientSize = New Size(1004, 746 + Menü.Height)
     End Sub
 
     Private Sub KrediVerw_Load(sender As Object, e As EventArgs) Handles Me.Load

@@ -78,6 +78,7 @@ End If
     Catch ex As IOException
         rc = 11
         FehlerTxt = ex.Message
+        NetStream.Close()
         Exit Sub
     End Try
 
@@ -90,6 +91,9 @@ End If
     Loop
 
     FileStream.Close()
+    NetStream.Close()
+    If HttpWebResponse IsNot Nothing Then HttpWebResponse.Close()
+    If FtpWebResponse IsNot Nothing Then FtpWebResponse.Close()
     ' rc is set to 0 only after the whole stream has been copied.
     rc = 0
     FehlerTxt = ""

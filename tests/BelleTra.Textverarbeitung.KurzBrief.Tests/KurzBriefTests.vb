@@ -43,4 +43,36 @@ Public Class KurzBriefTests
             End Using
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Brief_NachDemDrucken_WirdWiederGespeichert()
+        Dim adr = NeueAdresse("Buchhandlung Druck", "")
+        Dim Boxen As New List(Of String)   ' an error box is recorded and closed
+        Dim Zu As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler Zu.Tick, Sub() Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).Where(Function(f) f.Visible AndAlso f.Modal).ToList().ForEach(Sub(f)
+                                                                                                                                                              Boxen.Add(f.Text)
+                                                                                                                                                              f.Close()
+                                                                                                                                                          End Sub)
+        Zu.Start()
+        ' Printed through the Access host, which takes the macro.
+        Quatero.Basis.App.AccessApplication = New Microsoft.Office.Interop.Access.Application
+        Quatero.Basis.App.IsTest = False
+        Try
+            Using main As New frmKurzBriefMain(adr.Nummer, AdrGruppe.Kunde)
+                main.Show()
+                main.KurzBrief.Drucken(False)
+                Dim briefID = CInt(CType(main.BS_Brief.Current, DataRowView)("BriefID"))
+                CType(main.BS_Brief.Current, DataRowView)("Betreff") = "Nachtrag"
+                main.BS_Brief.ResetCurrentItem()
+                main.KurzBrief.Speichern()
+                Dim cmd = Quatero.Basis.Datenbank.SqlConnect.CreateSqlCommand()
+                cmd.CommandText = "SELECT Betreff FROM KurzBriefBrief WHERE gedrucktam IS NOT NULL AND BriefID = " & briefID
+                Assert.Equal("Nachtrag", cmd.ExecuteScalar())
+            End Using
+        Finally
+            Quatero.Basis.App.IsTest = True
+            Zu.Dispose()
+        End Try
+        Assert.Empty(Boxen)
+    End Sub
 End Class

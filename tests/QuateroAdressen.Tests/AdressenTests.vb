@@ -69,7 +69,7 @@ Public Class AdressenTests
         SqlConnect.RunSql("INSERT INTO AdrImportProfile (Profilname, Trennzeichen, Umschlusszeichen, ErsteZeileTitel, SpaltenVonBisStelle, Feld_NummerDefinition, Feld_SuchnameDefinition, " &
                           "Feld_AnredeDefinition, Feld_Name1Definition, Feld_Name2Definition, Feld_Name3Definition, Feld_StraßeDefinition, Feld_LandDefinition, Feld_PLZDefinition, Feld_OrtDefinition, " &
                           "Feld_TelefonDefinition, Feld_FaxDefinition, Feld_MobilDefinition, Feld_EMailDefinition, Feld_WebsiteDefinition, Feld_InterneBemerkungDefinition, Feld_ExterneBemerkungDefinition) " &
-                          "VALUES ('CSV', ';', '""', 1, 0, '[Feld1]', '[Feld2]', '', '[Feld2] [Feld3]', '', '', '', '', '[Feld4]', '[Feld5]', '', '', '', '', '', '', '')")
+                          "VALUES ('CSV', ';', '""', 1, 0, '[Feld1]', '[Feld2]', '', '[Feld2] [Feld3]', '', '', '', '', '[Feld4]', '[Feld5]', '', '', '', '', '', 'Vorname [Feld3]', 'aus [Feld5]')")
         Dim datei = IO.Path.GetTempFileName()
         IO.File.WriteAllLines(datei, {"Nr;Name;Vorname;PLZ;Ort",
                                       "97001;""Birn; Gut"";Eva;89073;Ulm",
@@ -85,6 +85,7 @@ Public Class AdressenTests
         Dim neu As New Adresse(97001, AdrGruppe.Kunde)
         neu.Nachlesen()
         Assert.Equal("Birn; Gut|Birn; Gut Eva|89073|Ulm", neu.SuchName & "|" & neu.Name1 & "|" & neu.PLZ & "|" & neu.Ort)
+        Assert.Equal("Vorname Eva|aus Ulm", neu.InterneBemerkung & "|" & neu.ExterneBemerkung)
         vorhanden.Nachlesen()
         Assert.Equal("Bestand", vorhanden.SuchName)
         Assert.False(Adresse.Exists(97002, AdrGruppe.Kunde))

@@ -82,8 +82,8 @@ Public Class AccessAufrufeTests
         Dim Auftrag = SqlConnect.OpenDataset("SELECT * FROM Auftrag INNER JOIN Projekte ON ProjektNr = AuftragNr WHERE AuftragNr = '" & AuftragNr & "'").Tables(0).Rows(0)
         Assert.Equal({"Schulz", "4711", "4712", "4713", CStr(Status.StatusAuftragBestätigung)},
                      {Auftrag!KundenSuchName, CStr(Auftrag!AdrKunde), CStr(Auftrag!AdrAuftragAnschrift), CStr(Auftrag!AdrBetreiber), CStr(Auftrag!Status)})
-        ' The order's customer address, as the order's windows read it.
-        Assert.Equal("Schulz GmbH", New clsProjektauftrag(AuftragNr).Adresse1.AdrRow.Name1)
+        ' The order's customer address, as the order's windows and the search by name read it.
+        Assert.Equal("Schulz GmbH", SqlConnect.GetOneValue("SELECT Name1 FROM Auftrag_Adr WHERE AuftragStatus = 0 AND Gruppe = 21 AND AuftragNr = '" & AuftragNr & "'"))
         ' The next order takes the next number of the project order range.
         Assert.Equal(CStr(CInt(AuftragNr) + 1), New Quatero.Projektauftrag.PosBearbeitung.MainServiceProvider().ProjektauftragAnlegen(4711, Status.StatusAngebot, False, 0, 0, 0))
     End Sub

@@ -14,9 +14,12 @@ Public Class DateiDownloadTests
             IO.Directory.CreateDirectory(ordner)
             Dim rc As Integer, fehler As String = Nothing
 
-            BrinoTec.EvrovanService_Util.EvrovanService_Download(ordner, "DATANORM.001", server.Url & "preise/DATANORM.001", 0, "kunde7", "geheim", "", Nothing, rc, fehler)
-            Assert.Equal(0, rc)
-            Assert.Equal(inhalt, IO.File.ReadAllBytes(ordner & "DATANORM.001"))
+            ' Three in a row: each closes its response, so the two connections allowed per server are free again.
+            For i = 1 To 3
+                BrinoTec.EvrovanService_Util.EvrovanService_Download(ordner, "DATANORM.001", server.Url & "preise/DATANORM.001", 0, "kunde7", "geheim", "", Nothing, rc, fehler)
+                Assert.Equal(0, rc)
+                Assert.Equal(inhalt, IO.File.ReadAllBytes(ordner & "DATANORM.001"))
+            Next
 
             BrinoTec.EvrovanService_Util.EvrovanService_Download(ordner, "fehlt.001", server.Url & "preise/fehlt.001", 0, "kunde7", "geheim", "", Nothing, rc, fehler)
             Assert.Equal(10, rc)
