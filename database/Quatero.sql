@@ -5852,7 +5852,7 @@ CREATE TABLE [dbo].[DebiVerw_Mahnung_Einstellung] (
 GO
 IF OBJECT_ID(N'dbo.DebiVerw_TempAuswahlErweitert') IS NULL
 CREATE TABLE [dbo].[DebiVerw_TempAuswahlErweitert] (
-    [Id] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] NVARCHAR(100) NOT NULL, [Auswahl] BIT NOT NULL DEFAULT (0),
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] NVARCHAR(100) NOT NULL, [Auswahl] BIT NOT NULL DEFAULT (0),
     [RechNr] NVARCHAR(10) NOT NULL, [Zahlbetrag] DECIMAL(18, 2) NULL, [SkontoEingabe] DECIMAL(18, 2) NULL,
     [MinderungEingabe] DECIMAL(18, 2) NULL, [SicherheitEingabe] DECIMAL(18, 2) NULL, [OPBetrag] DECIMAL(18, 2) NULL,
     [KdNr] INT NULL, [KdName] NVARCHAR(255) NULL, [VorgNr] NVARCHAR(10) NULL, [RechDatum] DATETIME NULL, [ZahlZiel] SMALLINT NULL,

@@ -103,6 +103,9 @@ Public Class DebitorenTests
                                    End Sub
             timer.Start()
             Using stapel As New DebiVerwStapelverarbeitung(filter, False)
+                ' Shown as DebiVerw shows the view: it loads its list and footer totals.
+                stapel.Show()
+                Assert.Equal("R-400", CType(stapel.Controls.Find("grdAuswahl", True).Single(), DataGridView).Rows(0).Cells("RechNr").Value)
                 Dim aufbereiten = GetType(DebiVerwStapelverarbeitung).GetMethod("DatenAufbereiten_MahnungDrucken", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Assert.True(CBool(aufbereiten.Invoke(stapel, Nothing)))
             End Using
