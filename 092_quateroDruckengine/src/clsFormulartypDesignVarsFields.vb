@@ -345,7 +345,8 @@ Public Class clsFormulartypDesignVarsFields
         End Try
     End Function
     Function Field_GetDefaultWert(ByVal Feld As DataColumn) As Object
-        Dim objVar As clsVariableFeld = DataFelder.Item(Feld.ColumnName)
+        ' A form type without stored fields (LoadFormtyp leaves DataFelder Nothing) has no definition either.
+        Dim objVar As clsVariableFeld = If(DataFelder Is Nothing, Nothing, DataFelder.Item(Feld.ColumnName))
         ' Columns without a stored definition fall back on their .NET type. Whole numbers and
         ' Single give 0, Double 0.0, Date 01.01.1900 and Boolean False. Decimal and any other type
         ' give an empty string.

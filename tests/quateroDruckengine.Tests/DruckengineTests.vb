@@ -99,4 +99,42 @@ Public Class DruckengineTests
         Assert.Equal("Englisch", CStr(SqlConnect.GetOneValue("SELECT Bezeichnung FROM Auftrag_StandardTexte WHERE ID = 'ENG'")))
     End Sub
 
+    ''' <summary>
+    ''' An order of goods, its head and line stored through 102's data classes, printed through
+    ''' AusgabeBestellung: its form type has no stored fields yet, so a line's empty column takes
+    ''' its type's default.
+    ''' </summary>
+    <Fact>
+    Public Sub EineWarenbestellungGehtMitIhrenPositionenAus()
+        Dim ziel = Ordner & "B-1.pdf"
+        clsCreateFormulartyp.CreateFormulartyp_TabellenPruefen(90, "Bestellung", 1, "1. Vorlage", "Regie.lst")
+        Sql("UPDATE Auftrag_Formular_Neu SET PDFDateinameMailVersand = '" & ziel.Replace("/", "\") & "' WHERE FormStatus = 90 AND FormNummer = 1")
+        Dim kopf As New Quatero.Bestellwesen.Daten.clsDaten_BestellKopf With {.Nummer = "Frei_0901"}
+        kopf.Nachlesen()
+        kopf.NeuerVorgang()
+        kopf.Rows(0).HKZ = "GH1"
+        kopf.Rows(0).BestellInfo = "Baustelle Nord"
+        kopf.Rows(0).Speichern()
+        Dim elemente As New Quatero.Bestellwesen.Daten.clsDaten_BestellElemente With {.KopfNummer = "Frei_0901"}
+        elemente.Neu()
+        elemente.Rows(0).BestellNummer = "RV-22"
+        elemente.Rows(0).Stueck = 4
+        elemente.Rows(0).Ek = 7.5
+        elemente.Rows(0).Speichern()
+
+        Dim provider As New clsAllgemeinerLLDatenProvider(90, 1, SqlConnect.OpenDataset("SELECT * FROM BestellKopf WHERE Nummer = 'Frei_0901'"),
+                                                          SqlConnect.OpenDataset("SELECT * FROM BestellElemente WHERE KopfNummer = 'Frei_0901'"), "Bestellung Frei_0901")
+        Dim engine As New evrovanDruckengine With {.Datenpfad = Ordner, .LokalerPfad = Ordner}
+        engine.AusgabeBestellung(provider, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.PDFExport, 90, 1, 1, Date.Today)
+        Dim bis = Date.Now.AddSeconds(60)
+        While Not File.Exists(ziel) AndAlso Date.Now < bis
+            Windows.Forms.Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+
+        Dim text = File.ReadAllText(ziel)
+        Assert.Contains("BestellInfo=Baustelle Nord", text)
+        Assert.Matches("\[Row \d+\][^\[]*BestellNummer=RV-22", text)
+        Assert.Matches("\[Row \d+\][^\[]*Stueck=4", text)
+    End Sub
 End Class
