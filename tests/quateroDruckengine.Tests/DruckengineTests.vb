@@ -137,4 +137,25 @@ Public Class DruckengineTests
         Assert.Matches("\[Row \d+\][^\[]*BestellNummer=RV-22", text)
         Assert.Matches("\[Row \d+\][^\[]*Stueck=4", text)
     End Sub
+
+    ''' <summary>The cost report (form 1605): the target/actual sums of the projects' cost lines, one row a project.</summary>
+    <Fact>
+    Public Sub DieKostenauswertungGibtJedesProjektAus()
+        Dim ziel = Ordner & "KUE.pdf"
+        File.WriteAllText(Ordner & "FORMULAR/KÜ_SollIstÜbersicht.lst", "")
+        clsSollIstSummenUebersicht.CreateFormulartyp(SqlConnect.GetSqlCon)
+        Sql("UPDATE Auftrag_Formular_Neu SET PDFDateinameMailVersand = '" & ziel.Replace("/", "\") & "' WHERE FormStatus = 1605 AND FormNummer = 1")
+        Sql("INSERT INTO Projekt_Kostenstellen (Art, ProjektNr, LfdNr, KostenArt, Einzelpreis, Menge) VALUES ('P', 'K-1', 1, 1, 12.5, 4), ('P', 'K-1', 2, 0, 50, 2), ('P', 'K-2', 1, 5, 80, 1)")
+        Dim engine As New evrovanDruckengine With {.Datenpfad = Ordner, .LokalerPfad = Ordner}
+        engine.KostenueberwachungAuswertung("TEST", 1605, 1, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.PDFExport)
+        Dim bis = Date.Now.AddSeconds(60)
+        While Not File.Exists(ziel) AndAlso Date.Now < bis
+            Windows.Forms.Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+
+        Dim text = File.ReadAllText(ziel)
+        Assert.Matches("\[Row \d+\][^\[]*ProjektNr=K-1[^\[]*Ist.Material=50", text)
+        Assert.Matches("\[Row \d+\][^\[]*ProjektNr=K-2", text)
+    End Sub
 End Class
