@@ -13,6 +13,7 @@ Public Class AdrDetailsKontakt
     Protected Overrides Sub SchluesselVorbelegen(ByVal dt As DataTable)
         dt.Columns("AdrNummer").DefaultValue = m_Adresse.Nummer
         dt.Columns("AdrGruppe").DefaultValue = CInt(m_Adresse.Gruppe)
-        dt.Columns("ZeilenNr").DefaultValue = dt.Rows.Count + 1
+        ' Each new line takes the number after the address's highest one (a default would give all new lines the same).
+        AddHandler dt.TableNewRow, Sub(s, e) e.Row("ZeilenNr") = Quatero.Basis.Datentypen.UtilInt.NZ(dt.Compute("MAX(ZeilenNr)", "")) + 1
     End Sub
 End Class

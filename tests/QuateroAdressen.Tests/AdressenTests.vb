@@ -127,6 +127,24 @@ Public Class AdressenTests
         End Try
     End Sub
     <Fact>
+    Public Sub NeueKontakteEinerAdresseWerdenDurchnummeriert()
+        Dim adr As New Adresse With {.Gruppe = AdrGruppe.Kunde}
+        Assert.True(adr.AnlegenLeerSatz())
+        ' As the address window's contact panel takes two new lines, then saves with the address.
+        Using frm As New AdrDetailsKontakt(adr, Nothing)
+            frm.Show()
+            Dim Zeilen = CType(CType(CType(Feld(frm, "grdListe"), DataGridView).DataSource, BindingSource).DataSource, DataTable)
+            For Each name In {"Frau Kern", "Herr Laub"}
+                Dim Zeile = Zeilen.NewRow()
+                Zeile("Bezeichnung") = name
+                Zeilen.Rows.Add(Zeile)
+            Next
+            frm.SetDataChangesToMain()
+        End Using
+        Assert.Equal("Frau Kern|Herr Laub", SqlConnect.GetOneValue("SELECT MIN(Bezeichnung) + '|' + MAX(Bezeichnung) FROM Telefon WHERE AdrGruppe=1 AND AdrNummer=" & adr.Nummer))
+        Assert.Equal(2, CInt(SqlConnect.GetOneValue("SELECT COUNT(DISTINCT ZeilenNr) FROM Telefon WHERE AdrGruppe=1 AND AdrNummer=" & adr.Nummer)))
+    End Sub
+    <Fact>
     Public Sub TelefonnummerFindetIhreAdresseNurNachZiffern()
         Dim adr As New Adresse With {.Gruppe = AdrGruppe.Kunde}
         Assert.True(adr.AnlegenLeerSatz())
