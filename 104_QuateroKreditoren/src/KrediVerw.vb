@@ -27,6 +27,7 @@ Public Class KrediVerw
     End Function
 
     Public Sub New()
+        Me.SuspendLayout()
         Me.Text = "Kreditoren"
         panelFormHolder.Dock = DockStyle.Fill
         Me.Controls.Add(panelFormHolder)
@@ -41,8 +42,12 @@ Public Class KrediVerw
         Menü.Items.Add(Listen)
         Menü.Items.Add("Einstellungen", Nothing, Sub() EinstellungenÖffnen())
         Me.Controls.Add(Menü)
-        ' Room for the largest view, the open items (Krediuebersicht), below the toolbar.
-        Me.ClientSize = New Size(1004, 746 + Menü.Height)
+        ' Room for the largest view, the open items (Krediuebersicht, 1004 x 746), below the toolbar; scaled to the
+        ' font as the views' designer sizes are.
+        Me.AutoScaleDimensions = New SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = AutoScaleMode.Font
+        Me.ClientSize = New Size(1004, 771)
+        Me.ResumeLayout(False)
     End Sub
 
     Private Sub KrediVerw_Load(sender As Object, e As EventArgs) Handles Me.Load

@@ -191,6 +191,31 @@ Public Class KreditorenTests
         Assert.Equal({300.0, -50.0}, {rech.GetOPBetrag(), gs.GetOPBetrag()})
     End Sub
 
+    <Fact>
+    Public Sub ListeUndSucheZeigenDieRechnungenDesLieferanten()
+        Lieferant(4712, "Holz Hoffmann")
+        Rechnung("ER-4712-1", 4712, 119)
+        Rechnung("ER-4712-2", 4712, 238)
+        Dim verw As KrediVerw = KrediVerw.Create()
+        verw.Show()
+        Try
+            ' The window has room for its open-items view below the toolbar.
+            Assert.True(verw.ClientSize.Width >= 1004 AndAlso verw.ClientSize.Height >= 746, verw.ClientSize.ToString())
+            ' The print list, as its menu opens it: the preview tab lists both invoices.
+            verw.LoadAnsicht(KrediVerwAnsicht.ListenDrucken)
+            Feld(Of TabControl)(verw, "tabCtl").SelectedTab = Feld(Of TabPage)(verw, "TabDetailAuswahl")
+            Assert.Equal({"ER-4712-1", "ER-4712-2"}, Feld(Of DataGridView)(verw, "grdAuswahl").Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("RechNr").Value)).Where(Function(s) s.StartsWith("ER-4712")).OrderBy(Function(s) s))
+            ' The open items searched by the supplier's number.
+            verw.LoadAnsicht(KrediVerwAnsicht.Kreditorübersicht)
+            Dim such = Feld(Of Control)(verw, "txtSuchBegriff")
+            such.Text = "4712"
+            such.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(such, {New KeyEventArgs(Keys.Enter)})
+            Assert.Equal(2, Feld(Of DataGridView)(verw, "grdOPs").Rows.Count)
+        Finally
+            verw.Dispose()
+        End Try
+    End Sub
+
 End Class
 
 ''' <summary>One SQL Server stand-in for all test classes.</summary>
