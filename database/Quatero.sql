@@ -5852,7 +5852,7 @@ CREATE TABLE [dbo].[DebiVerw_Mahnung_Einstellung] (
 GO
 IF OBJECT_ID(N'dbo.DebiVerw_TempAuswahlErweitert') IS NULL
 CREATE TABLE [dbo].[DebiVerw_TempAuswahlErweitert] (
-    [Id] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] NVARCHAR(100) NOT NULL, [Auswahl] BIT NOT NULL DEFAULT (0),
+    [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [RechnerId] NVARCHAR(100) NOT NULL, [Auswahl] BIT NOT NULL DEFAULT (0),
     [RechNr] NVARCHAR(10) NOT NULL, [Zahlbetrag] DECIMAL(18, 2) NULL, [SkontoEingabe] DECIMAL(18, 2) NULL,
     [MinderungEingabe] DECIMAL(18, 2) NULL, [SicherheitEingabe] DECIMAL(18, 2) NULL, [OPBetrag] DECIMAL(18, 2) NULL,
     [KdNr] INT NULL, [KdName] NVARCHAR(255) NULL, [VorgNr] NVARCHAR(10) NULL, [RechDatum] DATETIME NULL, [ZahlZiel] SMALLINT NULL,
@@ -11114,3 +11114,12 @@ CREATE VIEW Textbausteine_Mobile_View AS
     FROM PDA_Link l INNER JOIN TextBausteine t ON t.Nummer = l.intKey
     WHERE l.Art = 'T'
 GO
+-- ===== issue 24 (creditors, dunning, ELO filing, print engine, orders, letters): begin =====
+-- The order statuses' texts (Auftrag_Status), as 049's evrovanProjektauftrag.AB_GetStringFromStatus
+-- names them: the search list (055) and the status choice read them from this table.
+IF NOT EXISTS (SELECT 1 FROM Auftrag_Status)
+INSERT INTO Auftrag_Status (StatusNr, StatusText) VALUES (10, N'Blankett'), (20, N'Angebot'), (30, N'Materialbedarf'),
+    (40, N'Auftrag'), (50, N'Lieferschein'), (60, N'Abschlagrechnung'), (70, N'Schlussrechnung'), (80, N'Gutschrift'),
+    (90, N'Bestellung'), (100, N'Regierechnung'), (110, N'Sammelrechnung'), (120, N'Wartungsrechnung')
+GO
+-- ===== issue 24: end =====

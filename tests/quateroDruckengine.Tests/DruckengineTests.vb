@@ -99,4 +99,63 @@ Public Class DruckengineTests
         Assert.Equal("Englisch", CStr(SqlConnect.GetOneValue("SELECT Bezeichnung FROM Auftrag_StandardTexte WHERE ID = 'ENG'")))
     End Sub
 
+    ''' <summary>
+    ''' An order of goods, its head and line stored through 102's data classes, printed through
+    ''' AusgabeBestellung: its form type has no stored fields yet, so a line's empty column takes
+    ''' its type's default.
+    ''' </summary>
+    <Fact>
+    Public Sub EineWarenbestellungGehtMitIhrenPositionenAus()
+        Dim ziel = Ordner & "B-1.pdf"
+        clsCreateFormulartyp.CreateFormulartyp_TabellenPruefen(90, "Bestellung", 1, "1. Vorlage", "Regie.lst")
+        Sql("UPDATE Auftrag_Formular_Neu SET PDFDateinameMailVersand = '" & ziel.Replace("/", "\") & "' WHERE FormStatus = 90 AND FormNummer = 1")
+        Dim kopf As New Quatero.Bestellwesen.Daten.clsDaten_BestellKopf With {.Nummer = "Frei_0901"}
+        kopf.Nachlesen()
+        kopf.NeuerVorgang()
+        kopf.Rows(0).HKZ = "GH1"
+        kopf.Rows(0).BestellInfo = "Baustelle Nord"
+        kopf.Rows(0).Speichern()
+        Dim elemente As New Quatero.Bestellwesen.Daten.clsDaten_BestellElemente With {.KopfNummer = "Frei_0901"}
+        elemente.Neu()
+        elemente.Rows(0).BestellNummer = "RV-22"
+        elemente.Rows(0).Stueck = 4
+        elemente.Rows(0).Ek = 7.5
+        elemente.Rows(0).Speichern()
+
+        Dim provider As New clsAllgemeinerLLDatenProvider(90, 1, SqlConnect.OpenDataset("SELECT * FROM BestellKopf WHERE Nummer = 'Frei_0901'"),
+                                                          SqlConnect.OpenDataset("SELECT * FROM BestellElemente WHERE KopfNummer = 'Frei_0901'"), "Bestellung Frei_0901")
+        Dim engine As New evrovanDruckengine With {.Datenpfad = Ordner, .LokalerPfad = Ordner}
+        engine.AusgabeBestellung(provider, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.PDFExport, 90, 1, 1, Date.Today)
+        Dim bis = Date.Now.AddSeconds(60)
+        While Not File.Exists(ziel) AndAlso Date.Now < bis
+            Windows.Forms.Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+
+        Dim text = File.ReadAllText(ziel)
+        Assert.Contains("BestellInfo=Baustelle Nord", text)
+        Assert.Matches("\[Row \d+\][^\[]*BestellNummer=RV-22", text)
+        Assert.Matches("\[Row \d+\][^\[]*Stueck=4", text)
+    End Sub
+
+    ''' <summary>The cost report (form 1605): the target/actual sums of the projects' cost lines, one row a project.</summary>
+    <Fact>
+    Public Sub DieKostenauswertungGibtJedesProjektAus()
+        Dim ziel = Ordner & "KUE.pdf"
+        File.WriteAllText(Ordner & "FORMULAR/KÜ_SollIstÜbersicht.lst", "")
+        clsSollIstSummenUebersicht.CreateFormulartyp(SqlConnect.GetSqlCon)
+        Sql("UPDATE Auftrag_Formular_Neu SET PDFDateinameMailVersand = '" & ziel.Replace("/", "\") & "' WHERE FormStatus = 1605 AND FormNummer = 1")
+        Sql("INSERT INTO Projekt_Kostenstellen (Art, ProjektNr, LfdNr, KostenArt, Einzelpreis, Menge) VALUES ('P', 'K-1', 1, 1, 12.5, 4), ('P', 'K-1', 2, 0, 50, 2), ('P', 'K-2', 1, 5, 80, 1)")
+        Dim engine As New evrovanDruckengine With {.Datenpfad = Ordner, .LokalerPfad = Ordner}
+        engine.KostenueberwachungAuswertung("TEST", 1605, 1, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.PDFExport)
+        Dim bis = Date.Now.AddSeconds(60)
+        While Not File.Exists(ziel) AndAlso Date.Now < bis
+            Windows.Forms.Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+
+        Dim text = File.ReadAllText(ziel)
+        Assert.Matches("\[Row \d+\][^\[]*ProjektNr=K-1[^\[]*Ist.Material=50", text)
+        Assert.Matches("\[Row \d+\][^\[]*ProjektNr=K-2", text)
+    End Sub
 End Class
