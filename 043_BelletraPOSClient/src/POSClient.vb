@@ -61,10 +61,11 @@ Public Class POSClient
             Array.Sort(strFiles)
             For I = 0 To strFiles.Count - 1
                 ' ImportFolder ends with "\" (SaveConfig appends it), so Replace leaves only the
-                ' file name. The prefix test is case-insensitive because of ToUpper.
+                ' file name. The prefix test is case-insensitive because of ToUpper; the path is queued
+                ' as found, since a file system may tell the cases apart.
                 If strFiles(I).Replace(Config.ImportFolder, "").ToUpper.Substring(0, 4) = "POS_" Then
                     'Neue Datei gefunden!
-                    ImportFiles.Add(strFiles(I).ToUpper)
+                    ImportFiles.Add(strFiles(I))
                 End If
             Next
         End If

@@ -54,4 +54,26 @@ Public Class DsfinvkExportTests
         Assert.Contains(";7;", abschluss(1))
         Directory.Delete(ordner, True)
     End Sub
+    <Fact>
+    Public Sub OhneTse_HaeltDieBelegeMitSteuerUndZahlung()
+        ' A receipt booked with the TSE setting off (TransactionGuid NULL) and a closing saved without its cash columns.
+        Sql("DELETE FROM Kassenzahlungen; DELETE FROM KassenVorgänge; DELETE FROM KassenBelege; DELETE FROM Kasse_AbschlussDaten; DELETE FROM Kassen")
+        Sql("INSERT INTO Kassen (KassenNr, KassenName, SerienNummer) VALUES (2, 'Kasse 2', 'SN-2')")
+        Sql("INSERT INTO Kasse_AbschlussDaten (Kasse, AbschlussNr, VonDatum, BisDatum, BelegDatum, Bar, Anfang, Einzahlungen, Gutscheine, Gutschriften, BezahlteRechnungen, Auszahlungen_Voll, Auszahlungen_Halb, Auszahlungen_Ohne) " &
+            "VALUES (2, 1, '2026-04-01 08:00:00', '2026-04-01 19:00:00', '2026-04-01 19:00:00', 112, 100, 0, 0, 0, 0, 0, 0, 0)")
+        Sql("INSERT INTO KassenBelege (KassenNr, BelegNr, Datum, ZahlungsZeit, KassiererNummer, Initialien, AdrNummer, Kundensuchname, ZahlungsBetrag, Storno, Beleg_VorgangsArt, Abschluss_FK) " &
+            "SELECT 2, 1, '2026-04-01 11:00:00', '2026-04-01 11:01:00', 1, 'CD', 0, '', 12, 0, 1, ID FROM Kasse_AbschlussDaten")
+        Sql("INSERT INTO KassenVorgänge (KassenNr, BelegNr, LfdNummer, VorgangsArt, ArtikelIdent, ISBN, ArtikelNummer, MatchCode, Menge, VK, Gesamt, MWSt, MwstSatz, Rabatt, Datum) VALUES " &
+            "(2, 1, 1, 1, 1, '9783161484100', '1', 'Ein Buch', 1, 12, 12, '2', 0.07, 0, '2026-04-01 11:00:00')")
+        Sql("INSERT INTO Kassenzahlungen (KassenNr, BelegNr, LfdNr, ZahlungsArt, ZahlungsBetrag, ÜbergabeBetrag, RückgabeBetrag, Easyzvt_HaendlerbelegOptional) VALUES (2, 1, 1, 0, 12, 20, 8, 0)")
+        Dim ordner = Path.Combine(Path.GetTempPath(), "dsfinvk-ohnetse" & Process.GetCurrentProcess().Id)
+
+        Call New DSFinVK_Export().DoExport(2, 2, New Date(2026, 4, 1), New Date(2026, 4, 1, 23, 59, 59), ordner, New FinanzExportOptionen With {.Kassendaten = True})
+
+        Assert.Equal(2, Zeilen(ordner, "transactions_vat.csv").Length)
+        Assert.Equal(2, Zeilen(ordner, "datapayment.csv").Length)
+        Assert.True(Zeilen(ordner, "payment.csv").Length > 1)
+        Assert.Equal(2, Zeilen(ordner, "cashpointclosing.csv").Length)
+        Directory.Delete(ordner, True)
+    End Sub
 End Class

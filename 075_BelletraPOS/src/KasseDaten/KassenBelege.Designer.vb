@@ -1379,11 +1379,11 @@ Partial Public Class KassenBelege
         
         Public Property TransactionGuid() As String
             Get
-                Try 
+                If Me.IsTransactionGuidNull Then
+                    Return String.Empty
+                Else
                     Return CType(Me(Me.tableKassenBelege.TransactionGuidColumn),String)
-                Catch e As System.InvalidCastException
-                    Throw New System.Data.StrongTypingException("StrongTyping_CananotAccessDBNull", e)
-                End Try
+                End If
             End Get
             Set
                 Me(Me.tableKassenBelege.TransactionGuidColumn) = value
