@@ -1375,13 +1375,13 @@ CREATE TABLE [dbo].[Artikel_InventurBestand] (
 );
 GO
 -- NeueArtikelNummer (clsArtikel.NeueArtikelnummer in 025, ArtikelConnect.ArtikelFreieNummerSuchen in 091): the next free
--- article number, "A" and seven digits, one above the highest such number in Artikel.
+-- article number, one above the highest numeric number in Artikel (issue 25: 007's ArtikelSuchenNummer and its
+-- callers read the article number as a number).
 CREATE PROCEDURE NeueArtikelNummer @Result NVARCHAR(10) OUTPUT
 AS
 BEGIN
     SET NOCOUNT ON
-    SELECT @Result = 'A' + RIGHT('0000000' + CAST(ISNULL(MAX(TRY_CAST(SUBSTRING(Artikelnummer, 2, 7) AS INT)), 0) + 1 AS VARCHAR(7)), 7)
-    FROM Artikel WHERE LEN(Artikelnummer) = 8 AND Artikelnummer LIKE 'A%'
+    SELECT @Result = CAST(ISNULL(MAX(TRY_CAST(Artikelnummer AS INT)), 0) + 1 AS NVARCHAR(10)) FROM Artikel
 END
 GO
 -- 020_BelleTraAdressen: the customer-number pool of an Alpha chain bookshop (Nummernkreise.AnzahlVerfügbareAlphaKundenNr).
@@ -3055,4 +3055,22 @@ BEGIN
                  OR (@SuchFelderOption >= 1 AND ISNULL(a.Name1, N'') LIKE @SuchBegriff3) OR (@SuchFelderOption = 2 AND ISNULL(a.Name2, N'') LIKE @SuchBegriff3))) x
     ORDER BY x.Nummer
 END
+GO
+-- Issue 25 (H8): what 067's order jobs need.
+-- GetMWSTFaktor (025 ArtikelBestellungen.CopyArtikelBundleInfoToBestVorgang): the VAT rate of a tax key as a
+-- fraction, as GlobalVar.GetMWSTFaktor gives it: 1 full rate, 2 reduced rate (settings MwSt_voll / MwSt_halb,
+-- in percent; 19 and 7 where unset), any other key 0.
+CREATE FUNCTION dbo.GetMWSTFaktor (@MWST TINYINT) RETURNS FLOAT AS
+BEGIN
+    RETURN CASE @MWST
+        WHEN 1 THEN ISNULL((SELECT CAST(CAST(Wert AS NVARCHAR(50)) AS FLOAT) FROM Vorgaben WHERE Feldname = 'MwSt_voll'), 19) / 100.0
+        WHEN 2 THEN ISNULL((SELECT CAST(CAST(Wert AS NVARCHAR(50)) AS FLOAT) FROM Vorgaben WHERE Feldname = 'MwSt_halb'), 7) / 100.0
+        ELSE 0 END
+END
+GO
+-- Order numbers: normal orders count up from the highest (MaxVorgangNr + 1), batch orders down from the lowest
+-- (MinVorgangNr - 1), and the order lists take VorgangNr > 0. Order 0, between the two, is the installation's first
+-- row, so both queries answer 0 on a database without orders.
+INSERT INTO [dbo].[Artikel_LieferantBestellungen] ([VorgangNr], [AnfrageNr], [VerkehrsNrAusAdresse], [Bezahlt], [Bezahlen], [FiBuGebucht], [VVABestellungen])
+SELECT 0, 0, 0, 0, 0, 0, 0 WHERE NOT EXISTS (SELECT 1 FROM [dbo].[Artikel_LieferantBestellungen]);
 GO

@@ -11,8 +11,10 @@ Public Class InteropStartTests
 
     ''' <summary>The company's database settings, which init reads, point at the test database.</summary>
     Public Sub New(db As LibrasFixture)
-        RegistryStr.RegistryFirma = Firma
+        ' The stand-in's setting stands under the fixture's company.
+        RegistryStr.RegistryFirma = "SqlServerTest"
         Dim verbindung = RegistryStr.GetSetting(RegistrySection.Pfade, "ODBC_Connect").Replace("evrovan", "libras")
+        RegistryStr.RegistryFirma = Firma
         For Each abschnitt In {RegistrySection.Datenbank, RegistrySection.libraPath}
             RegistryStr.SaveSetting(abschnitt, "DatenMDB", IO.Path.Combine(IO.Path.GetTempPath(), "Libras.mdb"))
             RegistryStr.SaveSetting(abschnitt, "ODBC_Connect", verbindung)
@@ -44,6 +46,19 @@ Public Class InteropStartTests
         Dim ek As Double = 8, vk As Double = 12
         Assert.True(front.ArtikelVKKalkulieren(8, 12, ek, vk, 7, 0))
         Assert.Equal(15.0, vk)
+    End Sub
+
+    <Fact>
+    Public Sub ArtikelNachNummerGefunden()
+        ' A new article takes the next free number (NeueArtikelNummer), which the front end reads as a number.
+        Dim front As New InteropStart
+        front.init(Firma)
+        Dim art As New Artikel
+        Assert.True(art.AnlegenLeerSatz())
+        art.Bezeichnung = "Nummernbuch"
+        Assert.True(art.Speichern())
+
+        Assert.Equal(CLng(art.Artikelnummer), front.ArtikelSuchenNummer(art.Artikelnummer))
     End Sub
 
 End Class
