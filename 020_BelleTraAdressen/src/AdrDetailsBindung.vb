@@ -3,15 +3,18 @@ Imports System.Text.RegularExpressions
 ''' <summary>
 ''' Binds the fields of an address detail panel to the main form's address row: each control whose
 ''' name, without its type prefix (txt, chk, cmb, ...) and a "_Binding" suffix, names a column of
-''' the Adressen row.
+''' the Adressen row, or the column that AndereSpalte gives for a control named otherwise.
 ''' </summary>
 Friend Module AdrDetailsBindung
+
+    ''' <summary>Controls whose column has another name: the account page's account number is the bank account number.</summary>
+    Private ReadOnly AndereSpalte As New Dictionary(Of String, String) From {{"txtKontoNr", "BankKontoNummer"}}
 
     Friend Sub AdresseBinden(ByVal nContainer As Control, ByVal nBs As BindingSource)
         Dim dt = TryCast(nBs.DataSource, DataTable)
         If dt Is Nothing Then Return
         For Each ctl As Control In nContainer.Controls
-            Dim Feld As String = Regex.Replace(ctl.Name, "^(cmbmc|txt|chk|cmb|check|dtp|radio)_?|_Binding$", "", RegexOptions.IgnoreCase)
+            Dim Feld As String = If(AndereSpalte.ContainsKey(ctl.Name), AndereSpalte(ctl.Name), Regex.Replace(ctl.Name, "^(cmbmc|txt|chk|cmb|check|dtp|radio)_?|_Binding$", "", RegexOptions.IgnoreCase))
             If ctl.DataBindings.Count = 0 AndAlso Not TypeOf ctl Is Label AndAlso Feld <> "" AndAlso dt.Columns.Contains(Feld) Then
                 Dim Cmb = TryCast(ctl, ComboBox)
                 Dim Prop As String = If(TypeOf ctl Is CheckBox, "Checked", If(TypeOf ctl Is DateTimePicker, "Value",

@@ -179,4 +179,20 @@ Public Class AdrBaumTests
             If frm IsNot Nothing Then frm.Close()
         End Try
     End Function
+    <Fact>
+    Public Sub Kontoseite_ZeigtDieKontonummer()
+        Dim adr = NeueAdresse("Konto")
+        SqlConnect.RunSql("UPDATE Adressen SET BLZ = '37040044', BankKontoNummer = '0532013000', BeiRechnungImmerPdfErstellen = 1 WHERE Nummer = " & adr.Nummer & " AND Gruppe = 1")
+        Dim frm = AdrMain.CreateAdressenNeuÖffnen()
+        Try
+            frm.Show()
+            frm.ShowAdresse(New Adresse(adr.Nummer, AdrGruppe.Kunde))
+            frm.AdrBaum.ShowDetailForm(adr.Nummer, AdrBaum.AdressDetail.Konto)
+            For i = 1 To 50 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+            Assert.Equal("0532013000", frm.Controls.Find("txtKontoNr", True)(0).Text)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
 End Class
