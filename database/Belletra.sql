@@ -1076,9 +1076,9 @@ CREATE TABLE [dbo].[Kasse_AbschlussDaten] (
     [Auszahlungen] FLOAT NULL,
     [Gutscheine] FLOAT NULL,
     [Gutschriften] FLOAT NULL,
-    [Umsatz_Voll] FLOAT NULL,
-    [Umsatz_Halb] FLOAT NULL,
-    [Umsatz_Ohne] FLOAT NULL,
+    [Umsatz_Voll] FLOAT NOT NULL DEFAULT (0),
+    [Umsatz_Halb] FLOAT NOT NULL DEFAULT (0),
+    [Umsatz_Ohne] FLOAT NOT NULL DEFAULT (0),
     [BezahlteRechnungen] FLOAT NULL,
     [AnzahlKunden] FLOAT NULL,
     [LadenUmsatz] FLOAT NULL,
@@ -1130,12 +1130,12 @@ CREATE TABLE [dbo].[Kasse_AbschlussDaten] (
     [Kredit_Voll] FLOAT NULL,
     [Kredit_Halb] FLOAT NULL,
     [Kredit_Null] FLOAT NULL,
-    [Bar_Gutschriften] FLOAT NULL,
-    [Bar_Gutscheine] FLOAT NULL,
-    [Bar_Null] FLOAT NULL,
-    [Bar_Rechnungen] FLOAT NULL,
-    [Bar_Halb] FLOAT NULL,
-    [Bar_Voll] FLOAT NULL,
+    [Bar_Gutschriften] FLOAT NOT NULL DEFAULT (0),
+    [Bar_Gutscheine] FLOAT NOT NULL DEFAULT (0),
+    [Bar_Null] FLOAT NOT NULL DEFAULT (0),
+    [Bar_Rechnungen] FLOAT NOT NULL DEFAULT (0),
+    [Bar_Halb] FLOAT NOT NULL DEFAULT (0),
+    [Bar_Voll] FLOAT NOT NULL DEFAULT (0),
     [Kredit_Gutschriften] FLOAT NULL,
     [Kredit_Gutscheine] FLOAT NULL,
     [Kredit_Rechnungen] FLOAT NULL,
@@ -1375,13 +1375,13 @@ CREATE TABLE [dbo].[Artikel_InventurBestand] (
 );
 GO
 -- NeueArtikelNummer (clsArtikel.NeueArtikelnummer in 025, ArtikelConnect.ArtikelFreieNummerSuchen in 091): the next free
--- article number, "A" and seven digits, one above the highest such number in Artikel.
+-- article number, one above the highest numeric number in Artikel (issue 25: 007's ArtikelSuchenNummer and its
+-- callers read the article number as a number).
 CREATE PROCEDURE NeueArtikelNummer @Result NVARCHAR(10) OUTPUT
 AS
 BEGIN
     SET NOCOUNT ON
-    SELECT @Result = 'A' + RIGHT('0000000' + CAST(ISNULL(MAX(TRY_CAST(SUBSTRING(Artikelnummer, 2, 7) AS INT)), 0) + 1 AS VARCHAR(7)), 7)
-    FROM Artikel WHERE LEN(Artikelnummer) = 8 AND Artikelnummer LIKE 'A%'
+    SELECT @Result = CAST(ISNULL(MAX(TRY_CAST(Artikelnummer AS INT)), 0) + 1 AS NVARCHAR(10)) FROM Artikel
 END
 GO
 -- 020_BelleTraAdressen: the customer-number pool of an Alpha chain bookshop (Nummernkreise.AnzahlVerfügbareAlphaKundenNr).
@@ -3666,4 +3666,21 @@ IF OBJECT_ID(N'WarGrZuordnung_LiBraS_KNO') IS NULL
 CREATE TABLE [dbo].[WarGrZuordnung_LiBraS_KNO] (
     [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [WarGr_LiBraS] NVARCHAR(50) NULL, [VonWarGrIndexCD] NVARCHAR(10) NULL, [BisWarGrIndexCD] NVARCHAR(10) NULL,
     [WarGrIndex_Libras] NVARCHAR(10) NULL, [WarGr_KNO] NVARCHAR(50) NULL)
+-- Issue 25 (H8): what 067's order jobs need.
+-- GetMWSTFaktor (025 ArtikelBestellungen.CopyArtikelBundleInfoToBestVorgang): the VAT rate of a tax key as a
+-- fraction, as GlobalVar.GetMWSTFaktor gives it: 1 full rate, 2 reduced rate (settings MwSt_voll / MwSt_halb,
+-- in percent; 19 and 7 where unset), any other key 0.
+CREATE FUNCTION dbo.GetMWSTFaktor (@MWST TINYINT) RETURNS FLOAT AS
+BEGIN
+    RETURN CASE @MWST
+        WHEN 1 THEN ISNULL((SELECT CAST(CAST(Wert AS NVARCHAR(50)) AS FLOAT) FROM Vorgaben WHERE Feldname = 'MwSt_voll'), 19) / 100.0
+        WHEN 2 THEN ISNULL((SELECT CAST(CAST(Wert AS NVARCHAR(50)) AS FLOAT) FROM Vorgaben WHERE Feldname = 'MwSt_halb'), 7) / 100.0
+        ELSE 0 END
+END
+GO
+-- Order numbers: normal orders count up from the highest (MaxVorgangNr + 1), batch orders down from the lowest
+-- (MinVorgangNr - 1), and the order lists take VorgangNr > 0. Order 0, between the two, is the installation's first
+-- row, so both queries answer 0 on a database without orders.
+INSERT INTO [dbo].[Artikel_LieferantBestellungen] ([VorgangNr], [AnfrageNr], [VerkehrsNrAusAdresse], [Bezahlt], [Bezahlen], [FiBuGebucht], [VVABestellungen])
+SELECT 0, 0, 0, 0, 0, 0, 0 WHERE NOT EXISTS (SELECT 1 FROM [dbo].[Artikel_LieferantBestellungen]);
 GO
