@@ -99,4 +99,25 @@ Public Class KISDebitorTests
         Assert.Equal(25.0, KISConnect.GetGesamtUmsatzKunde(kunde, Nothing, False, True))
     End Sub
 
+    <Fact>
+    Public Sub TheFrontEndOpensACreditorInvoiceByItsNumber()
+        Dim cmd = KISConnect.SqlConnector.CreateSqlCommand()
+        cmd.CommandText = "INSERT INTO KrediVerw_Rechnungen (RechNr, LiefNr, RechDatum, ValutaDatum, Bankeinzug, SkontoZiel, ZahlZiel, Hauswährung, Druckwährung, FiBuGebucht, UST) " &
+                          "VALUES ('ER-5', 7, '2025-04-01', '2025-04-01', 0, 0, 30, 'EUR', 'EUR', 0, 19)"
+        cmd.ExecuteNonQuery()
+        ' As Access does: the connection comes from the front end's macro, the ledger from beside the library.
+        Dim verbindung = Quatero.Basis.Datenbank.SqlConnect.GetConnectionString()
+        Dim access As New Microsoft.Office.Interop.Access.Application
+        access.Makros("AccessGetADOConnection") = Function(a) CObj(verbindung)
+        Quatero.Basis.App.AccessApplication = access
+        Try
+            Call New Quatero.FiBu.Access.InteropStart().ShowKreditor("ER-5", "7")
+            Dim fenster = Application.OpenForms.Cast(Of Form).Single(Function(f) TypeName(f) = "KrediVerw")
+            Assert.Equal("ER-5", fenster.Controls.Find("txtRechNr", True).Single.Text)
+            fenster.Close()
+        Finally
+            Quatero.Basis.App.AccessApplication = Nothing
+        End Try
+    End Sub
+
 End Class
