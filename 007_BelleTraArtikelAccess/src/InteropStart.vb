@@ -419,7 +419,7 @@ Public Class InteropStart
             If Not WcfServeAvailable Then
                 If Not App.AccessApplication Is Nothing Then
                     Dim objprocstartinfo As ProcessStartInfo = getArtikelToolsProcInfo()
-                    objprocstartinfo.Arguments &= "/ARTIKELUPDATE"
+                    objprocstartinfo.Arguments &= " /ARTIKELUPDATE"
                     Process.Start(objprocstartinfo)
                 Else
                     MsgBox("Die Diverse Listen Funktion können Sie nur in Verbindung mit der Belletra Access Version verwenden!")

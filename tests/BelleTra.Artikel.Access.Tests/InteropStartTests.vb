@@ -46,4 +46,22 @@ Public Class InteropStartTests
         Assert.Equal(15.0, vk)
     End Sub
 
+    <Fact>
+    Public Sub AToolCallStartsTheToolsProgramAndReachesIt()
+        ' The front end's folder, whose DLLs\ holds the tools programs, is here the part's build folder.
+        Dim access As New Microsoft.Office.Interop.Access.Application
+        access.Makros("GetAccessCurrentProject") = Function(a) CObj(IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "BelleTraArtikelAccess")))
+        Dim front As New InteropStart
+        front.init(Firma)
+        front.setAccessObject(access)
+        Dim aufrufe = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "Belletra.Artikel.Tools", "Aufrufe.txt")
+        If IO.File.Exists(aufrufe) Then IO.File.Delete(aufrufe)
+        Using t As New Timer With {.Interval = 500}
+            AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList.ForEach(Sub(f) f.Close())
+            t.Start()
+            front.OpenAbholfachPflegeByKundenNr("4711")
+        End Using
+        Assert.Contains("Abholfachpflege" & vbTab & "OpenAbholfachPflegeFilteredByKundenAdressNr" & vbTab & "4711", IO.File.ReadAllLines(aufrufe))
+    End Sub
+
 End Class
