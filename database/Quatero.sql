@@ -10600,3 +10600,8 @@ IF OBJECT_ID(N'dbo.ArtikelEigeneTexte') IS NULL
 CREATE TABLE [dbo].[ArtikelEigeneTexte] ([Nummer] INT NOT NULL PRIMARY KEY, [Bezeichnung] VARCHAR(255) NULL, [Bestellnummer] VARCHAR(255) NULL,
     [Text1] VARCHAR(255) NULL, [Text2] VARCHAR(255) NULL, [TextFeld] VARCHAR(MAX) NULL)
 GO
+
+-- Issue 23 (048 ImportCloudData): the day's actual working time that 039's import of the cloud's times writes with
+-- each received time (ZeitErf_GetTOMTOMBuchungen still answers the hours booked that day under the same name).
+ALTER TABLE ZeitErf_TOMTOMBuchungen ADD TagesIstAZ float NULL
+GO
