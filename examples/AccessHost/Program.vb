@@ -25,11 +25,12 @@ Module Program
         access.Makros("AccessGetADOConnection") = Function(a) verbindung
         access.Makros("GetAccessCurrentProject") = Function(a) IO.Path.GetDirectoryName(IO.Path.GetFullPath(args(0)))
         ' In the front end the base (Quatero.Basis.App) already holds the Access application, which
-        ' the first part's Init handed to it, when a class is created; classes without an init of
-        ' their own (and their constructors) rely on that.
+        ' the first part's Init handed to it; classes without an init of their own rely on that,
+        ' their constructors too.
+        Dim typ As Type = teil.GetType(args(1), True)
         Dim basis As Type = Type.GetType("Quatero.Basis.App, Quatero.Basis")
-        If basis IsNot Nothing AndAlso basis.GetProperty("AccessApplication").GetValue(Nothing) Is Nothing Then basis.GetProperty("AccessApplication").SetValue(Nothing, access)
-        Dim klasse As Object = Activator.CreateInstance(teil.GetType(args(1), True))
+        If basis IsNot Nothing AndAlso Not {"Init", "setAccessObject", "setConnectionString"}.Any(Function(n) typ.GetMethod(n, BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase) IsNot Nothing) Then basis.GetProperty("AccessApplication").SetValue(Nothing, access)
+        Dim klasse As Object = Activator.CreateInstance(typ)
         For Each init In {"Init", "setAccessObject", "setConnectionString"}
             Dim m As MethodInfo = klasse.GetType.GetMethod(init, BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase)
             If m IsNot Nothing Then
@@ -37,6 +38,7 @@ Module Program
                 m.Invoke(klasse, m.GetParameters.Select(Function(p) If(p.ParameterType Is GetType(String) AndAlso Not (p.IsOptional AndAlso p.Name.Contains("Firma")), CObj(verbindung), If(p.IsOptional, p.DefaultValue, access))).ToArray)
             End If
         Next
+        If basis IsNot Nothing AndAlso basis.GetProperty("AccessApplication").GetValue(Nothing) Is Nothing Then basis.GetProperty("AccessApplication").SetValue(Nothing, access)
         Dim ergebnis As Object = CallByName(klasse, args(2), CallType.Method, args.Skip(3).Cast(Of Object).ToArray)
         If ergebnis IsNot Nothing Then Console.WriteLine(ergebnis)
         ' Access keeps running while the part's forms are open (on this thread or the parts' own); so does the host.
