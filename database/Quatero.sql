@@ -10601,6 +10601,7 @@ CREATE TABLE [dbo].[ArtikelEigeneTexte] ([Nummer] INT NOT NULL PRIMARY KEY, [Bez
     [Text1] VARCHAR(255) NULL, [Text2] VARCHAR(255) NULL, [TextFeld] VARCHAR(MAX) NULL)
 GO
 
+<<<<<<< HEAD
 -- ===== issue 20: tables, views and first rows that the Quatero jobs read and the schema lacked =====
 
 -- The SEPA / DTAUS payment run of the creditors (104 KrediVerwZahlungsausgang.DatenAufbereiten writes
@@ -11123,3 +11124,9 @@ INSERT INTO Auftrag_Status (StatusNr, StatusText) VALUES (10, N'Blankett'), (20,
     (90, N'Bestellung'), (100, N'Regierechnung'), (110, N'Sammelrechnung'), (120, N'Wartungsrechnung')
 GO
 -- ===== issue 24: end =====
+=======
+-- Issue 23 (048 ImportCloudData): the day's actual working time that 039's import of the cloud's times writes with
+-- each received time (ZeitErf_GetTOMTOMBuchungen still answers the hours booked that day under the same name).
+ALTER TABLE ZeitErf_TOMTOMBuchungen ADD TagesIstAZ float NULL
+GO
+>>>>>>> h6

@@ -24,7 +24,13 @@ Module Program
         Dim access As Microsoft.Office.Interop.Access.Application = CreateObject("Access.Application")
         access.Makros("AccessGetADOConnection") = Function(a) verbindung
         access.Makros("GetAccessCurrentProject") = Function(a) IO.Path.GetDirectoryName(IO.Path.GetFullPath(args(0)))
-        Dim klasse As Object = Activator.CreateInstance(teil.GetType(args(1), True))
+        ' In the front end the base (Quatero.Basis.App) already holds the Access application, which
+        ' the first part's Init handed to it; classes without an init of their own rely on that,
+        ' their constructors too.
+        Dim typ As Type = teil.GetType(args(1), True)
+        Dim basis As Type = Type.GetType("Quatero.Basis.App, Quatero.Basis")
+        If basis IsNot Nothing AndAlso Not {"Init", "setAccessObject", "setConnectionString"}.Any(Function(n) typ.GetMethod(n, BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase) IsNot Nothing) Then basis.GetProperty("AccessApplication").SetValue(Nothing, access)
+        Dim klasse As Object = Activator.CreateInstance(typ)
         For Each init In {"Init", "setAccessObject", "setConnectionString"}
             Dim m As MethodInfo = klasse.GetType.GetMethod(init, BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase)
             If m IsNot Nothing Then
@@ -32,9 +38,6 @@ Module Program
                 m.Invoke(klasse, m.GetParameters.Select(Function(p) If(p.ParameterType Is GetType(String) AndAlso Not (p.IsOptional AndAlso p.Name.Contains("Firma")), CObj(verbindung), If(p.IsOptional, p.DefaultValue, access))).ToArray)
             End If
         Next
-        ' In the front end the base (Quatero.Basis.App) already holds the Access application, which
-        ' the first part's Init handed to it; classes without an init of their own rely on that.
-        Dim basis As Type = Type.GetType("Quatero.Basis.App, Quatero.Basis")
         If basis IsNot Nothing AndAlso basis.GetProperty("AccessApplication").GetValue(Nothing) Is Nothing Then basis.GetProperty("AccessApplication").SetValue(Nothing, access)
         Dim ergebnis As Object = CallByName(klasse, args(2), CallType.Method, args.Skip(3).Cast(Of Object).ToArray)
         If ergebnis IsNot Nothing Then Console.WriteLine(ergebnis)
