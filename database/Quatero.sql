@@ -10600,3 +10600,19 @@ IF OBJECT_ID(N'dbo.ArtikelEigeneTexte') IS NULL
 CREATE TABLE [dbo].[ArtikelEigeneTexte] ([Nummer] INT NOT NULL PRIMARY KEY, [Bezeichnung] VARCHAR(255) NULL, [Bestellnummer] VARCHAR(255) NULL,
     [Text1] VARCHAR(255) NULL, [Text2] VARCHAR(255) NULL, [TextFeld] VARCHAR(MAX) NULL)
 GO
+
+-- issue 21 (H4): the tables of the stock window's mobile scanner (LagerMain_Load's list of scanners,
+-- btnScannerLesenStart) and of the article search window's note lists.
+-- Artikel_MobilScannerImport: one mobile scanner: its name (ImportArt) and the file it leaves its
+-- readings in (Datei: one line per reading, "BestellNr;Menge" or "BestellNr;Menge;HKZ").
+IF OBJECT_ID(N'dbo.Artikel_MobilScannerImport') IS NULL
+CREATE TABLE [dbo].[Artikel_MobilScannerImport] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ImportArt] VARCHAR(255) NULL, [Datei] VARCHAR(255) NULL)
+GO
+-- Artikel_Suche_Notizen: a saved note list of the search window; its articles in _Elemente (KopfID).
+IF OBJECT_ID(N'dbo.Artikel_Suche_Notizen') IS NULL
+CREATE TABLE [dbo].[Artikel_Suche_Notizen] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] VARCHAR(255) NULL, [Notiz] VARCHAR(MAX) NULL)
+GO
+IF OBJECT_ID(N'dbo.Artikel_Suche_Notizen_Elemente') IS NULL
+CREATE TABLE [dbo].[Artikel_Suche_Notizen_Elemente] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [KopfID] INT NOT NULL, [ArtikelID] INT NULL,
+    [HKZ] VARCHAR(255) NULL, [BestellNr] VARCHAR(255) NULL, [Kurztext] VARCHAR(255) NULL, [Notiz] VARCHAR(MAX) NULL)
+GO

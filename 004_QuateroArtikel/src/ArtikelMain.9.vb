@@ -11,14 +11,29 @@ Partial Public Class ArtikelMain
 
 #Region "Bearbeiten"
 
+    ''' <summary>A shown article is freed for editing; one being edited or entered is saved.</summary>
     Private Sub Bearbeiten_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Bearbeiten.Click
-        _BearbeitenGeklickt = True
-        m_BearbeitungsStatus = ArtikelStatus.Bearbeiten
+        If m_BearbeitungsStatus = ArtikelStatus.Ansehen Then
+            _BearbeitenGeklickt = True
+            MaskenModusSetzen(ArtikelStatus.Bearbeiten)
+        Else
+            Speichern()
+        End If
     End Sub
 
+    ''' <summary>Drops the changes: the stored article is shown again (a new one is dropped).</summary>
     Private Sub btnAbbrechen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAbbrechen.Click
         _BearbeitenGeklickt = False
-        m_BearbeitungsStatus = ArtikelStatus.Ansehen
+        BS_Artikel.CancelEdit()
+        Dim Nummer As Integer = If(m_BearbeitungsStatus = ArtikelStatus.Anlegen, 0, UtilInt.NZ(SqlRe.DataTable.Rows(0)("Nummer"), 0))
+        ArtikelAnzeigen(Nummer)
+    End Sub
+
+    ''' <summary>After the short texts, an empty matchcode is taken from the first text.</summary>
+    Private Sub Text3_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles Text3.Leave
+        If m_BearbeitungsStatus <> ArtikelStatus.Ansehen AndAlso UtilString.IsStringLeer(MatchCode.Text) Then
+            MatchCode.Text = Microsoft.VisualBasic.Left(UtilString.NZ(Text1.Text, ""), MatchCode.MaxLength)
+        End If
     End Sub
 
     ''' <summary>A field changed by input puts a shown article into editing.</summary>
@@ -28,7 +43,7 @@ Partial Public Class ArtikelMain
             RegieZuschlagsMultiFest.TextDurchEingabeGeaendert, Para35Anteil_Euro.TextDurchEingabeGeaendert, Para35Anteil.TextWurdeGeaendert,
             Werks.TextDurchEingabeGeaendert, RevNummer_Info.TextDurchEingabeGeaendert, Langtext_Eigen.TextWurdeGeaendert,
             RabattGr.SelectionChangeCommitted, ZuschlGr.SelectionChangeCommitted
-        If m_BearbeitungsStatus = ArtikelStatus.Ansehen Then m_BearbeitungsStatus = ArtikelStatus.Bearbeiten
+        If m_BearbeitungsStatus = ArtikelStatus.Ansehen AndAlso ArtikelGeladen() Then MaskenModusSetzen(ArtikelStatus.Bearbeiten)
     End Sub
 
     Private Sub HKZ_SelectionChangeCommitted(ByVal sender As Object, ByVal e As EventArgs) Handles HKZ.SelectionChangeCommitted

@@ -101,19 +101,31 @@ Partial Public Class Artikel_Finder
     End Sub
 
     ''' <summary>
-    ''' Puts the named screen into the article area: "Artikel" the article screen, "Lager" the
-    ''' stock screen.
+    ''' Shows the named screen in the article area: "Artikel" the article screen (ArtikelBearbeitung,
+    ''' on the chosen article), "Lager" the stock screen (sfhLagerBearbeitung), which takes its
+    ''' article from the article screen kept behind it.
     ''' </summary>
     Private Sub Subform_Besetzen(ByVal FormName As String)
-        Select Case FormName
-            Case "Artikel"
-                If TypeOf ArtikelBearbeitung.SubForm Is ArtikelMain Then Exit Sub
-                ArtikelBearbeitung.SubForm = New ArtikelMain
-            Case "Lager"
-                If TypeOf ArtikelBearbeitung.SubForm Is LagerMain Then Exit Sub
-                ArtikelBearbeitung.SubForm = New LagerMain(Me, EkPreiseAnzeigen)
-        End Select
+        If Not TypeOf ArtikelBearbeitung.SubForm Is ArtikelMain Then
+            ArtikelBearbeitung.SubForm = New ArtikelMain(Me)
+            If m_MerkeArtikel <> 0 Then ArtikelMainForm.ArtikelAnzeigen(m_MerkeArtikel)
+        End If
+        ArtikelBearbeitung.Visible = FormName = "Artikel"
+        sfhLagerBearbeitung.Visible = FormName = "Lager"
+        If FormName = "Lager" Then
+            If Not TypeOf sfhLagerBearbeitung.SubForm Is LagerMain Then sfhLagerBearbeitung.SubForm = New LagerMain(Me, EkPreiseAnzeigen)
+            sfhLagerBearbeitung.BringToFront()
+        Else
+            ArtikelBearbeitung.BringToFront()
+        End If
     End Sub
+
+    ''' <summary>The article screen of the finder (Nothing before it is shown).</summary>
+    Public ReadOnly Property ArtikelMainForm As ArtikelMain
+        Get
+            Return TryCast(ArtikelBearbeitung.SubForm, ArtikelMain)
+        End Get
+    End Property
 
     Private Sub btnSuchen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSuchen.Click
         SucheStarten(m_AufrufHKZ, SuchBegriff.Text)

@@ -15,6 +15,7 @@ Partial Public Class Artikel_Finder
         m_grdHändler.HKZ = m_AufrufHKZ
         m_grdHändler.Refresh_Grid()
         HändlerBereich = m_AufrufHKZ
+        If MaskenModus = ArtikelMaskenModus.Finder_Artikelbearbeitung Then Subform_Besetzen("Artikel")
         If m_SucheGleichStarten OrElse Not UtilString.IsStringLeer(m_AufrufBestellNr) Then SucheStarten(m_AufrufHKZ, m_AufrufBestellNr)
         m_BeimLaden = False
     End Sub
@@ -99,6 +100,8 @@ Partial Public Class Artikel_Finder
     Private Sub ArtikelDazu_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ArtikelDazu.Click, ArtikelDazu_a.Click
         m_AnlegenGeklickt = True
         Subform_Besetzen("Artikel")
+        ArtikelMainForm.ÄnderungenPrüfen()
+        ArtikelMainForm.ArtikelNeu(m_AufrufHKZ)
     End Sub
 
     Private Sub HändlerDazu_Click(ByVal sender As Object, ByVal e As EventArgs) Handles HändlerDazu.Click
@@ -132,7 +135,7 @@ Partial Public Class Artikel_Finder
 
     Private Sub Lager_SelectionChangeCommitted(ByVal sender As Object, ByVal e As EventArgs) Handles Lager.SelectionChangeCommitted
         AktuellesLager = UtilInt.NZ(Lager.SelectedValue, AktuellesLager)
-        Dim LagerForm = TryCast(ArtikelBearbeitung.SubForm, LagerMain)
+        Dim LagerForm = TryCast(sfhLagerBearbeitung.SubForm, LagerMain)
         If LagerForm IsNot Nothing Then LagerForm.DatenAnzeigen(True)
     End Sub
 
@@ -211,6 +214,16 @@ Partial Public Class Artikel_Finder
     Private Sub grdArtikel_RowEnter(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles grdArtikel.RowEnter
         If e.RowIndex < 0 OrElse Not grdArtikel.Columns.Contains("Nummer") Then Exit Sub
         m_MerkeArtikel = UtilInt.NZ(grdArtikel.Rows(e.RowIndex).Cells("Nummer").Value, 0)
+        ArtikelWechseln()
+    End Sub
+
+    ''' <summary>The chosen article (m_MerkeArtikel) into the article screen, and the stock screen on it.</summary>
+    Private Sub ArtikelWechseln()
+        If ArtikelMainForm Is Nothing OrElse Not ArtikelDatenInFormAnzeigen OrElse m_MerkeArtikel = 0 Then Exit Sub
+        ArtikelMainForm.ÄnderungenPrüfen()
+        ArtikelMainForm.ArtikelAnzeigen(m_MerkeArtikel)
+        Dim LagerForm = TryCast(sfhLagerBearbeitung.SubForm, LagerMain)
+        If LagerForm IsNot Nothing AndAlso sfhLagerBearbeitung.Visible Then LagerForm.DatenAnzeigen()
     End Sub
 
     Private Sub grdArtikel_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles grdArtikel.MouseDown

@@ -199,8 +199,9 @@ Public Class EvrovanTextBox
                     End If
                 Case Else
                     ' StringValue passes the text itself through Format with the format
-                    ' string.
-                    Me.Text = Format(Me.Text, m_EvrovanFormatString)
+                    ' string; a numeric text is formatted as its number, as Format does with
+                    ' Visual Basic's runtime on Windows (Mono's returns the format string).
+                    Me.Text = Format(If(IsNumeric(Me.Text), CObj(CDbl(Me.Text)), Me.Text), m_EvrovanFormatString)
             End Select
         End If
 

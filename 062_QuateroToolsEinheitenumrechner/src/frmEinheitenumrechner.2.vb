@@ -707,7 +707,7 @@ Partial Public Class frmEinheitenumrechner
         Dim shorttons As Double = 0
 
         ' Gramm is the base of the mass group. Example: 1000 gives 1.0000 in masse2, 0.0010 in
-        ' masse3, 15,432.0988 in masse4, 35.2734 in masse5, 2.2046 in masse6 and 0.0787 in masse7.
+        ' masse3, 15,432.0988 in masse4, 35.2734 in masse5, 2.2046 in masse6 and 0.0011023 in masse7.
         kg = Gramm / 1000
         masse2.Text = kg.ToString("N4")
 
@@ -723,8 +723,8 @@ Partial Public Class frmEinheitenumrechner
         pounds = Gramm / 453.59
         masse6.Text = pounds.ToString("N4")
 
-        shorttons = Gramm / 12700
-        masse7.Text = shorttons.ToString("N4")
+        shorttons = Gramm / 907184.74
+        masse7.Text = shorttons.ToString("N7")
 
     End Sub
 
@@ -756,8 +756,8 @@ Partial Public Class frmEinheitenumrechner
         pounds = g / 453.59
         masse6.Text = pounds.ToString("N4")
 
-        shorttons = g / 12700
-        masse7.Text = shorttons.ToString("N4")
+        shorttons = g / 907184.74
+        masse7.Text = shorttons.ToString("N7")
 
     End Sub
 
@@ -789,8 +789,8 @@ Partial Public Class frmEinheitenumrechner
         pounds = g / 453.59
         masse6.Text = pounds.ToString("N4")
 
-        shorttons = g / 12700
-        masse7.Text = shorttons.ToString("N4")
+        shorttons = g / 907184.74
+        masse7.Text = shorttons.ToString("N7")
 
     End Sub
 
@@ -822,8 +822,8 @@ Partial Public Class frmEinheitenumrechner
         pounds = g / 453.59
         masse6.Text = pounds.ToString("N4")
 
-        shorttons = g / 12700
-        masse7.Text = shorttons.ToString("N4")
+        shorttons = g / 907184.74
+        masse7.Text = shorttons.ToString("N7")
 
     End Sub
 
@@ -853,8 +853,8 @@ Partial Public Class frmEinheitenumrechner
         pounds = g / 453.59
         masse6.Text = pounds.ToString("N4")
 
-        shorttons = g / 12700
-        masse7.Text = shorttons.ToString("N4")
+        shorttons = g / 907184.74
+        masse7.Text = shorttons.ToString("N7")
 
     End Sub
 
@@ -884,8 +884,8 @@ Partial Public Class frmEinheitenumrechner
         kg = g / 1000
         masse2.Text = kg.ToString("N4")
 
-        shorttons = g / 12700
-        masse7.Text = shorttons.ToString("N4")
+        shorttons = g / 907184.74
+        masse7.Text = shorttons.ToString("N7")
 
     End Sub
 
@@ -900,8 +900,8 @@ Partial Public Class frmEinheitenumrechner
         Dim pounds As Double = 0
         Dim shorttons As Double = masse7.Text
 
-        ' Example: 1 in masse7 gives 12,700.0000 in masse1 and about 28.0 in masse6.
-        g = shorttons * 12700
+        ' Example: 1 in masse7 gives 907,184.7400 in masse1 and about 2,000 in masse6.
+        g = shorttons * 907184.74
         masse1.Text = g.ToString("N4")
 
         pounds = g / 453.59

@@ -120,4 +120,57 @@ Public Class ArtikelTests
         Assert.Equal("D-101", Nummern("1=1"))
     End Sub
 
+    Private Shared Sub Klick(frm As Form, Name As String)
+        CType(frm.Controls.Find(Name, True)(0), Button).PerformClick()
+    End Sub
+
+    Private Shared Function Feld(frm As Form, Name As String) As String
+        Return frm.Controls.Find(Name, True)(0).Text
+    End Function
+
+    <Fact>
+    Public Sub AnArticleIsCreatedWithItsPricesFoundEditedAndShownWithSubArticlesReferencesAndStock()
+        Using Finder = Artikel_Finder.Create()
+            Finder.Show()
+            Dim Artikel As ArtikelMain = Finder.ArtikelMainForm
+            Klick(Finder, "ArtikelDazu")
+            Tippen(Artikel, "HKZ", "0005")
+            Tippen(Artikel, "BestellNr", "N-100")
+            Tippen(Artikel, "Text1", "Rohrschelle")
+            Dim Text3 = Artikel.Controls.Find("Text3", True)(0)
+            Text3.GetType().GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Text3, {EventArgs.Empty})
+            Tippen(Artikel, "Brutto", "200")
+            Tippen(Artikel, "EKMulti", "0.6")
+            Klick(Artikel, "Bearbeiten")
+            Dim Satz = SqlConnect.GetData("SELECT Nummer, EK, Brutto, EKMulti, MatchCode FROM Artikel WHERE HKZ='0005' AND BestellNr='N-100'").Rows(0)
+            Assert.Equal({120.0, 200.0, 0.6}, {CDbl(Satz("EK")), CDbl(Satz("Brutto")), CDbl(Satz("EKMulti"))})
+            Assert.Equal("Rohrschelle", Satz("MatchCode"))
+            Assert.Equal(ArtikelStatus.Ansehen, Artikel.BearbeitungsStatus)
+
+            ArtikelAnlegen("0005", "N-101", "Dübel")
+            ArtikelAnlegen("0005", "N-102", "Schelle verzinkt")
+            SqlConnect.RunSql("INSERT INTO Artikel_UnterArtikel (HauptHKZ, HauptBestellNr, LfdNr, UnterHKZ, UnterBestellNr, Menge) VALUES ('0005', 'N-100', 1, '0005', 'N-101', 2)")
+            SqlConnect.RunSql("UPDATE Artikel SET RevNummer = 'R1' WHERE BestellNr IN ('N-100', 'N-102')")
+            Artikel.ArtikelAnzeigen(0)
+            Finder.SucheVonAussenStarten("0005", "N-100", True)
+            Assert.Equal("Rohrschelle", Feld(Artikel, "Text1"))
+            Assert.Equal(1, CType(Artikel.Controls.Find("grdUnterArtikel", True)(0), DataGridView).Rows.Count)
+            Assert.Equal(2, CType(Artikel.Controls.Find("grdReferenzen", True)(0), DataGridView).Rows.Count)
+
+            Klick(Artikel, "Bearbeiten")
+            Tippen(Artikel, "Text2", "verzinkt")
+            Klick(Artikel, "Bearbeiten")
+            Assert.Equal("verzinkt", SqlConnect.GetData("SELECT Text2 FROM Artikel WHERE Nummer=" & CInt(Satz("Nummer"))).Rows(0)(0))
+            Klick(Artikel, "Bearbeiten")
+            Tippen(Artikel, "Text2", "blank")
+            Klick(Artikel, "btnAbbrechen")
+            Assert.Equal("verzinkt", Feld(Artikel, "Text2"))
+
+            CType(Finder.GetType().GetField("_btnLager", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Finder), ToolStripButton).PerformClick()
+            Dim Lager = CType(Finder.Controls.Find("sfhLagerBearbeitung", True)(0), Quatero.Controls.SubFormHolder).SubForm
+            Assert.Equal("N-100", Feld(Lager, "tbxBestellNr"))
+            Assert.StartsWith("Rohrschelle verzinkt", Feld(Lager, "tbxKurztext"))
+        End Using
+    End Sub
+
 End Class

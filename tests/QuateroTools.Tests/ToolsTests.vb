@@ -95,6 +95,17 @@ Public Class ToolsTests
     End Sub
 
     <Fact>
+    Public Sub Umrechner_GrammInShortTons()
+        Assert.Equal("0,0000022|907.184,7400",
+                     MitForm(Of frmEinheitenumrechner)(AddressOf Umrechner, Function(frm)
+                                                                               Eingeben(frm, "masse1", "2")
+                                                                               Dim Tons = Texte(frm, "masse7")
+                                                                               Eingeben(frm, "masse7", "1")
+                                                                               Return Tons & "|" & Texte(frm, "masse1")
+                                                                           End Function))
+    End Sub
+
+    <Fact>
     Public Sub Umrechner_N4RundetUndGruppiert_LeeresFeldGiltAlsNull()
         Assert.Equal("1.500.000,0000|0,0000|0|0,0000|0,0000",
                      MitForm(Of frmEinheitenumrechner)(AddressOf Umrechner, Function(frm)
