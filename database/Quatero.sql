@@ -10601,7 +10601,6 @@ CREATE TABLE [dbo].[ArtikelEigeneTexte] ([Nummer] INT NOT NULL PRIMARY KEY, [Bez
     [Text1] VARCHAR(255) NULL, [Text2] VARCHAR(255) NULL, [TextFeld] VARCHAR(MAX) NULL)
 GO
 
-<<<<<<< HEAD
 -- ===== issue 20: tables, views and first rows that the Quatero jobs read and the schema lacked =====
 
 -- The SEPA / DTAUS payment run of the creditors (104 KrediVerwZahlungsausgang.DatenAufbereiten writes
@@ -11124,9 +11123,24 @@ INSERT INTO Auftrag_Status (StatusNr, StatusText) VALUES (10, N'Blankett'), (20,
     (90, N'Bestellung'), (100, N'Regierechnung'), (110, N'Sammelrechnung'), (120, N'Wartungsrechnung')
 GO
 -- ===== issue 24: end =====
-=======
 -- Issue 23 (048 ImportCloudData): the day's actual working time that 039's import of the cloud's times writes with
 -- each received time (ZeitErf_GetTOMTOMBuchungen still answers the hours booked that day under the same name).
 ALTER TABLE ZeitErf_TOMTOMBuchungen ADD TagesIstAZ float NULL
 GO
->>>>>>> h6
+=======
+-- issue 21 (H4): the tables of the stock window's mobile scanner (LagerMain_Load's list of scanners,
+-- btnScannerLesenStart) and of the article search window's note lists.
+-- Artikel_MobilScannerImport: one mobile scanner: its name (ImportArt) and the file it leaves its
+-- readings in (Datei: one line per reading, "BestellNr;Menge" or "BestellNr;Menge;HKZ").
+IF OBJECT_ID(N'dbo.Artikel_MobilScannerImport') IS NULL
+CREATE TABLE [dbo].[Artikel_MobilScannerImport] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [ImportArt] VARCHAR(255) NULL, [Datei] VARCHAR(255) NULL)
+GO
+-- Artikel_Suche_Notizen: a saved note list of the search window; its articles in _Elemente (KopfID).
+IF OBJECT_ID(N'dbo.Artikel_Suche_Notizen') IS NULL
+CREATE TABLE [dbo].[Artikel_Suche_Notizen] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] VARCHAR(255) NULL, [Notiz] VARCHAR(MAX) NULL)
+GO
+IF OBJECT_ID(N'dbo.Artikel_Suche_Notizen_Elemente') IS NULL
+CREATE TABLE [dbo].[Artikel_Suche_Notizen_Elemente] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [KopfID] INT NOT NULL, [ArtikelID] INT NULL,
+    [HKZ] VARCHAR(255) NULL, [BestellNr] VARCHAR(255) NULL, [Kurztext] VARCHAR(255) NULL, [Notiz] VARCHAR(MAX) NULL)
+GO
+>>>>>>> h4
