@@ -210,11 +210,18 @@ Public Class KreditorenTests
                                  dlg.Close()
                              End Sub
         uhr.Start()
-        Using lauf As New KrediVerwZahlungsausgang(New KrediFilter With {.VonLiefNr = 70080, .BisLiefNr = 70080}, False)
-            lauf.Show()
-            GetType(KrediVerwZahlungsausgang).GetMethod("DatenAufbereiten", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                Invoke(lauf, New Object() {Quatero.FiBu.BankDTAUS.Ansicht.Kreditoren, -1, False, False})
-        End Using
+        ' The cents are taken after the decimal comma, as the program runs (German number format).
+        Dim kultur = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Using lauf As New KrediVerwZahlungsausgang(New KrediFilter With {.VonLiefNr = 70080, .BisLiefNr = 70080}, False)
+                lauf.Show()
+                GetType(KrediVerwZahlungsausgang).GetMethod("DatenAufbereiten", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                    Invoke(lauf, New Object() {Quatero.FiBu.BankDTAUS.Ansicht.Kreditoren, -1, False, False})
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = kultur
+        End Try
         uhr.Dispose()
         Assert.Equal({"490,50"}, zeilen)
         Dim dt = SqlConnect.GetData("SELECT * FROM Auftrag_Kreditoren_VarDTDaten WHERE RechnerId='" & SqlConnect.GetSqlComputerId() & "'")
