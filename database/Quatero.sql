@@ -11114,3 +11114,34 @@ CREATE VIEW Textbausteine_Mobile_View AS
     FROM PDA_Link l INNER JOIN TextBausteine t ON t.Nummer = l.intKey
     WHERE l.Art = 'T'
 GO
+
+-- Scalar functions the Quatero jobs call: a value or its replacement when NULL (047's direct-debit print,
+-- 014's equipment list), an amount rounded to places (047's open-item print), a point in time from its parts
+-- (014's due dates up to the end of today), and the first child node of a kind below a customer-service
+-- tree node (014 KDConnect.GetChildID).
+CREATE FUNCTION dbo.sqlUtil_IntNZ (@Wert sql_variant, @Ersatz int) RETURNS int AS
+BEGIN
+    RETURN ISNULL(CAST(@Wert AS int), @Ersatz)
+END
+GO
+CREATE FUNCTION dbo.sqlUtil_DatetimeNZ (@Wert datetime, @Ersatz datetime) RETURNS datetime AS
+BEGIN
+    RETURN ISNULL(@Wert, @Ersatz)
+END
+GO
+CREATE FUNCTION dbo.SetNachKomma (@Wert float, @Stellen int) RETURNS float AS
+BEGIN
+    RETURN ROUND(@Wert, @Stellen)
+END
+GO
+CREATE FUNCTION dbo.sqlUtil_DateTimeSerial (@Tag int, @Monat int, @Jahr int, @Stunde int, @Minute int, @Sekunde int) RETURNS datetime AS
+BEGIN
+    RETURN DATEADD(second, @Sekunde, DATEADD(minute, @Minute, DATEADD(hour, @Stunde, DATEADD(day, @Tag - 1,
+        DATEADD(month, @Monat - 1, DATEADD(year, @Jahr - 1900, CONVERT(datetime, '19000101', 112)))))))
+END
+GO
+CREATE FUNCTION dbo.KD_GetChildID (@BaumID int, @Typ int) RETURNS int AS
+BEGIN
+    RETURN (SELECT TOP 1 BaumID FROM KD_Baum WHERE ParentID = @BaumID AND Typ = @Typ ORDER BY BaumID)
+END
+GO
