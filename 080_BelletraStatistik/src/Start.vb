@@ -1,0 +1,14 @@
+Imports System.Windows
+
+''' <summary>
+''' The start of the statistics program: its main window reads the company from the command line
+''' (/firma=), serves "StatistikMainService" while it is open, and the program ends with it.
+''' </summary>
+Public Module Start
+
+    <STAThread>
+    Public Sub Main()
+        Call New Application().Run(New StatistikMain)
+    End Sub
+
+End Module
