@@ -31,14 +31,17 @@ Public Class ClientStarter
         If Not ServerLaeuft Then Service.StartWaitForClientExit(Process.GetCurrentProcess.Id, True)
         Service.OpenProgramOptions()
         Service.ShowOption(ParentElementName, ElementName, SubElementName, SubSubElementName)
-        Do While Dialog AndAlso Not _Geschlossen
-            Threading.Thread.Sleep(100)
-        Loop
+        ' Without the dialog the connection stays open, so the closing is reported later on.
+        If Dialog Then
+            Do Until _Geschlossen
+                Threading.Thread.Sleep(100)
+            Loop
+            _Client.CloseConnection()
+        End If
     End Sub
 
     Public Sub ProgramOptionsClosed(ByVal ProgramOptionsSaved As Boolean) Implements IProgramOptionsServiceCallback.ProgramOptionsClosed
         _Geschlossen = True
-        _Client.CloseConnection()
         If _CloseCallback IsNot Nothing Then _CloseCallback.Invoke()
     End Sub
 
