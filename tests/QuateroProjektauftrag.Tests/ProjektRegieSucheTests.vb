@@ -39,7 +39,7 @@ Public Class ProjektRegieSucheTests
     ''' </summary>
     <Fact>
     Public Sub ThePlainSearchFindsAnOrderByItsCustomer()
-        SqlConnect.RunSql("INSERT INTO Auftrag (AuftragNr, Datum, PROBEZ) VALUES ('P-40', '2019-05-02', 'Dach')")
+        SqlConnect.RunSql("INSERT INTO Auftrag (AuftragNr, Datum, PROBEZ, Status) VALUES ('P-40', '2019-05-02', 'Dach', 40)")
         SqlConnect.RunSql("INSERT INTO Auftrag_Adr (Gruppe, AuftragNr, AuftragStatus, SonstKey, SuchName) VALUES (21, 'P-40', 0, '', 'MOSER')")
         SqlConnect.RunSql("INSERT INTO Auftrag (AuftragNr, PROBEZ) VALUES ('P-41', 'Dach')")
         SqlConnect.RunSql("INSERT INTO Auftrag_Adr (Gruppe, AuftragNr, AuftragStatus, SonstKey, SuchName) VALUES (21, 'P-41', 0, '', 'KERN')")
@@ -47,6 +47,8 @@ Public Class ProjektRegieSucheTests
         Dim Suche As New evrovanProjektRegieSuche With {.ProgID = "T56"}
         Assert.True(Suche.SucheStarten("moser", True, False))
         Assert.Equal({"P", "P-40"}, {Suche.GewählterVorgang_Art, Suche.GewählterVorgang_AuftragNr})
+        ' The list names the order's status.
+        Assert.Equal("Auftrag", SqlConnect.GetOneValue("SELECT StatusText FROM TMPAuftragSucheErgebnis WHERE ProgID = 'T56' AND AuftragNr = 'P-40'"))
     End Sub
 
     <Fact>
