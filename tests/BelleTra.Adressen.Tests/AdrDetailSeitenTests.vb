@@ -3,12 +3,8 @@ Imports AdrGruppe = BelleTra.Adressen.Allgemein.AdrGruppe
 Imports Quatero.Basis.Datenbank
 Imports Xunit
 
-''' <summary>The account and supplier pages of the address window (020) in a fresh LiBraS database; any message box fails the test.</summary>
-Public Class AdrDetailSeitenTests
-    Implements IClassFixture(Of LibrasFixture)
-
-    Public Sub New(db As LibrasFixture)
-    End Sub
+''' <summary>The account and supplier pages of the address window (020) and its settings in a fresh LiBraS database; any message box fails the test.</summary>
+Partial Public Class AdrBaumTests
 
     ''' <summary>Shows the address in the window, opens the section and returns its page; the texts of the message boxes that came up go to Meldungen.</summary>
     Private Shared Function SeiteOeffnen(Of T As Form)(gruppe As AdrGruppe, detail As AdrBaum.AdressDetail, Meldungen As List(Of String)) As T
@@ -29,6 +25,8 @@ Public Class AdrDetailSeitenTests
             frm.Show()
             frm.ShowAdresse(adr)
             frm.AdrBaum.ShowDetailForm(adr.Nummer, detail)
+            ' The window remembers the section; the next one opens on the main data again.
+            Quatero.Basis.Registry.RegistryInt.SaveSetting(Quatero.Basis.Registry.RegistrySection.AdressBaum, "AdrBaumLetzteAuswahl" & CInt(gruppe), AdrBaum.AdressDetail.Grunddaten)
             For i = 1 To 20 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
             Return DirectCast(CType(frm.Controls.Find("SubFormHolderMain", True)(0), Quatero.Controls.SubFormHolder).SubForm, T)
         Finally
@@ -43,12 +41,13 @@ Public Class AdrDetailSeitenTests
     <Fact>
     Public Sub Kontoseite_ZeigtDieBonitaetsstufen()
         SqlConnect.RunSql("INSERT INTO Bonitätsgruppen (Stufe, Bezeichnung, Ampelfarbe, Sperren) VALUES (1, 'gut', 1, 0), (2, 'gesperrt', 3, 1)")
+        ObjectHandler.ReloadBonitätsgruppen() ' as the levels' editor does after saving
         Dim meldungen As New List(Of String)
         Dim seite = SeiteOeffnen(Of AdrDetailsKonto)(AdrGruppe.Kunde, AdrBaum.AdressDetail.Konto, meldungen)
         Assert.True(meldungen.Count = 0, String.Join(vbLf, meldungen))
         Dim stufen = CType(seite.Controls.Find("cmbBonitätsampel", True)(0), ComboBox)
         Assert.Equal({"", "gut", "gesperrt"}, stufen.Items.Cast(Of DataRowView).Select(Function(r) CStr(r("Bezeichnung"))).ToArray())
-        seite.FindForm().Close()
+        Application.OpenForms.OfType(Of AdrMain)().Last().Close()
     End Sub
 
     <Fact>
@@ -59,7 +58,7 @@ Public Class AdrDetailSeitenTests
         Assert.True(meldungen.Count = 0, String.Join(vbLf, meldungen))
         Dim bag = CType(seite.Controls.Find("cmb_BAG", True)(0), ComboBox)
         Assert.Equal({"", "BAG Frankfurt"}, bag.Items.Cast(Of DataRowView).Select(Function(r) CStr(r("Bezeichnung"))).ToArray())
-        seite.FindForm().Close()
+        Application.OpenForms.OfType(Of AdrMain)().Last().Close()
     End Sub
     ''' <summary>The address settings open after the rights check of a book-trade program (user 1 of a fresh LiBraS database).</summary>
     <Fact>
