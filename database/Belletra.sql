@@ -3074,3 +3074,11 @@ GO
 INSERT INTO [dbo].[Artikel_LieferantBestellungen] ([VorgangNr], [AnfrageNr], [VerkehrsNrAusAdresse], [Bezahlt], [Bezahlen], [FiBuGebucht], [VVABestellungen])
 SELECT 0, 0, 0, 0, 0, 0, 0 WHERE NOT EXISTS (SELECT 1 FROM [dbo].[Artikel_LieferantBestellungen]);
 GO
+-- 060's article main-data page (ArtikelDetailsHauptdaten.loadVerlagSource) lists the publishers kept so far;
+-- 091's import adds each new one.
+IF OBJECT_ID(N'Artikel_HistoryVerlage') IS NULL
+CREATE TABLE [dbo].[Artikel_HistoryVerlage] (
+    [VerlagBez] NVARCHAR(255) NOT NULL,
+    CONSTRAINT [PK_Artikel_HistoryVerlage] PRIMARY KEY ([VerlagBez])
+);
+GO

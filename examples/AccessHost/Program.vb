@@ -13,6 +13,16 @@ Module Program
             Console.Error.WriteLine("AccessHost <part.dll> <class> <method> [arguments...]")
             Return 2
         End If
+        ' As .NET outside a debugger: no check of calls to a window's handle from another thread. The parts switch the
+        ' check back on after their own calls, and Mono's X11 driver, unlike Windows, reads the windows of every thread
+        ' in any thread's message loop (the parts' DoEvents and the host's own), so the host keeps it off.
+        Dim ohnePruefung As New Threading.Thread(Sub()
+                                                    Do
+                                                        Control.CheckForIllegalCrossThreadCalls = Debugger.IsAttached
+                                                        Threading.Thread.Sleep(5)
+                                                    Loop
+                                                End Sub) With {.IsBackground = True}
+        ohnePruefung.Start()
         Dim teil As Assembly = Assembly.LoadFrom(args(0))
         AddHandler AppDomain.CurrentDomain.AssemblyResolve,
             Function(s, e) As Assembly
@@ -24,10 +34,17 @@ Module Program
         Dim access As Microsoft.Office.Interop.Access.Application = CreateObject("Access.Application")
         access.Makros("AccessGetADOConnection") = Function(a) verbindung
         access.Makros("GetAccessCurrentProject") = Function(a) IO.Path.GetDirectoryName(IO.Path.GetFullPath(args(0)))
+        ' The front end's company (the registry key of all settings): the one the part's init names as its default,
+        ' else none, and the base reads "Evrovan".
+        Dim firma As String = ""
+        access.Makros("GetRegistryFirma") = Function(a) firma
         Dim klasse As Object = Activator.CreateInstance(teil.GetType(args(1), True))
         For Each init In {"Init", "setAccessObject", "setConnectionString"}
             Dim m As MethodInfo = klasse.GetType.GetMethod(init, BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase)
             If m IsNot Nothing Then
+                For Each p In m.GetParameters.Where(Function(x) x.IsOptional AndAlso x.Name.Contains("Firma"))
+                    firma = CStr(p.DefaultValue)
+                Next
                 ' A string is the connection, unless it names the registry company (then the part's own default).
                 m.Invoke(klasse, m.GetParameters.Select(Function(p) If(p.ParameterType Is GetType(String) AndAlso Not (p.IsOptional AndAlso p.Name.Contains("Firma")), CObj(verbindung), If(p.IsOptional, p.DefaultValue, access))).ToArray)
             End If
