@@ -471,9 +471,10 @@ Partial Public Class frmSettings
     End Sub
 
     Private Sub txt_BestellmengeGroesserAls_TextChanged_1(sender As Object, e As EventArgs) Handles txt_BestellmengeGroesserAls.TextChanged
-        ' The threshold is the integer conversion of the masked text, for example "25" gives 25.
-        ' It is stored on every change, independent of the warning checkbox.
-        Grunddaten.Allgemein.WarnenWennBestellmengeGroeserAlsX = CInt(DirectCast(sender, MaskedTextBox).Text)
+        ' The threshold is the number of the masked text, for example "25" gives 25. It is stored on
+        ' every change, independent of the warning checkbox. Val reads the digits only: the box shows
+        ' its prompt characters ("__", "7_") while the window is built and while a number is typed.
+        Grunddaten.Allgemein.WarnenWennBestellmengeGroeserAlsX = CInt(Val(DirectCast(sender, MaskedTextBox).Text))
 
     End Sub
 
