@@ -3082,3 +3082,32 @@ CREATE TABLE [dbo].[Artikel_HistoryVerlage] (
     CONSTRAINT [PK_Artikel_HistoryVerlage] PRIMARY KEY ([VerlagBez])
 );
 GO
+-- The publishers' ISBN prefixes with their publisher address, group, distributor and discount (060's main-data page,
+-- 020's publisher group page), the authors kept so far and the goods-group indexes (060's main-data page).
+IF OBJECT_ID(N'Artikel_Verlagszuweisung') IS NULL
+CREATE TABLE [dbo].[Artikel_Verlagszuweisung] (
+    [ISBNPräfix] NVARCHAR(50) NOT NULL,
+    [AdressNummer] INT NULL,
+    [AdressGruppe] TINYINT NULL,
+    [Bezeichnung] NVARCHAR(255) NULL,
+    [Rabatt] FLOAT NULL,
+    [ZusammenSchluss_AdrNummer] INT NULL,
+    [Auslieferung_AdrNummer] INT NULL,
+    [VerlagzusammenschlussBezeichnung] NVARCHAR(255) NULL,
+    [Changed] BIT NOT NULL DEFAULT (0),
+    CONSTRAINT [PK_Artikel_Verlagszuweisung] PRIMARY KEY ([ISBNPräfix])
+);
+GO
+IF OBJECT_ID(N'Artikel_HistoryAutoren') IS NULL
+CREATE TABLE [dbo].[Artikel_HistoryAutoren] (
+    [AutorName] NVARCHAR(255) NOT NULL,
+    CONSTRAINT [PK_Artikel_HistoryAutoren] PRIMARY KEY ([AutorName])
+);
+GO
+IF OBJECT_ID(N'Artikel_WarGrIndex') IS NULL
+CREATE TABLE [dbo].[Artikel_WarGrIndex] (
+    [WarGrIndex] NVARCHAR(10) NOT NULL,
+    [Bezeichnung] NVARCHAR(255) NULL,
+    CONSTRAINT [PK_Artikel_WarGrIndex] PRIMARY KEY ([WarGrIndex])
+);
+GO

@@ -53,7 +53,15 @@ Module Program
         ' the first part's Init handed to it; classes without an init of their own rely on that.
         Dim basis As Type = Type.GetType("Quatero.Basis.App, Quatero.Basis")
         If basis IsNot Nothing AndAlso basis.GetProperty("AccessApplication").GetValue(Nothing) Is Nothing Then basis.GetProperty("AccessApplication").SetValue(Nothing, access)
-        Dim ergebnis As Object = CallByName(klasse, args(2), CallType.Method, args.Skip(3).Cast(Of Object).ToArray)
+        ' A callback that the front end would hand (a delegate parameter the command line can't give) stays Nothing.
+        Dim argumente As New List(Of Object)(args.Skip(3))
+        Dim aufruf = klasse.GetType.GetMethods.FirstOrDefault(Function(x) x.Name.Equals(args(2), StringComparison.OrdinalIgnoreCase) AndAlso x.GetParameters.Length > argumente.Count)
+        If aufruf IsNot Nothing Then
+            For Each p In aufruf.GetParameters.Skip(argumente.Count).TakeWhile(Function(x) GetType([Delegate]).IsAssignableFrom(x.ParameterType))
+                argumente.Add(Nothing)
+            Next
+        End If
+        Dim ergebnis As Object = CallByName(klasse, args(2), CallType.Method, argumente.ToArray)
         If ergebnis IsNot Nothing Then Console.WriteLine(ergebnis)
         ' Access keeps running while the part's forms are open (on this thread or the parts' own); so does the host.
         Dim bis As Date = Now.AddSeconds(2)
