@@ -61,4 +61,25 @@ Public Class InteropStartTests
         Assert.Equal(CLng(art.Artikelnummer), front.ArtikelSuchenNummer(art.Artikelnummer))
     End Sub
 
+    <Fact>
+    Public Sub Host_ZeigtDenArtikel()
+        ' The README's host example opens the article window through ShowArtikel; it stays while the window is open.
+        Dim front As New InteropStart
+        front.init(Firma)
+        Dim art As New Artikel
+        Assert.True(art.AnlegenLeerSatz())
+        art.Bezeichnung = "Hostbuch"
+        Assert.True(art.Speichern())
+        Dim root = AppDomain.CurrentDomain.BaseDirectory
+        While Not IO.File.Exists(IO.Path.Combine(root, "Quatero.slnx")) : root = IO.Path.GetDirectoryName(root.TrimEnd("/"c)) : End While
+        Dim bin = IO.Path.Combine(root, "bin")
+
+        Using host = Process.Start(New ProcessStartInfo("mono", String.Join(" ", """" & IO.Path.Combine(bin, "AccessHost", "AccessHost.exe") & """",
+                """" & IO.Path.Combine(bin, "BelleTraArtikelAccess", "BelleTra.Artikel.Access.dll") & """", "BelleTra.Artikel.Access.InteropStart", "ShowArtikel", art.ArtikelIdent)) With {.UseShellExecute = False})
+            Dim offen = Not host.WaitForExit(15000)
+            If offen Then host.Kill()
+            Assert.True(offen, "the host ended: its article window closed")
+        End Using
+    End Sub
+
 End Class
