@@ -7,9 +7,15 @@ Public Class ArtikelFilterTests
     <Fact>
     Public Sub Filterfelder_der_Quellen_stehen_im_Panel()
         Dim filter As New Artikel_Filter()
+        ObjectHandler.MainForm = New Artikel_Suchen()
+        ObjectHandler.propArtikel_Filter = filter
         For Each quelle In {(FilterModus.KNV, "Titelkategorisierung_Filter"), (FilterModus.VLB, "Sprache_Filter_VLB"), (FilterModus.Umbreit, "cmb_UmbreitEinschraenkung")}
             filter.SelectFilter(quelle.Item1, True)
             Assert.IsType(Of FlowLayoutPanel)(filter.Controls.Find(quelle.Item2, True).Single().Parent)
+            ' A search button builds the search term from the source's fields.
+            filter.Controls.Find("Titel_Filter", True).Single().Text = "Zauberberg"
+            ObjectHandler.propSuchString.StichwortBasteln()
+            Assert.Contains("Zauberberg", ObjectHandler.MainForm.Controls.Find("Suchbegriff", True).Single().Text)
         Next
     End Sub
 
