@@ -25,9 +25,9 @@ Public Class ArtikelTests
     <Fact>
     Public Sub Artikel_Angelegt_WirdGefundenUndGelöscht()
         Dim art = NeuerArtikel("978-3-16-148410-0")
-        Assert.Matches("^A\d{7}$", art.Artikelnummer)
+        Assert.Matches("^\d+$", art.Artikelnummer)
         Dim zweiter = NeuerArtikel("978-3-86680-192-9")
-        Assert.Equal(CInt(Mid(art.Artikelnummer, 2)) + 1, CInt(Mid(zweiter.Artikelnummer, 2)))
+        Assert.Equal(CInt(art.Artikelnummer) + 1, CInt(zweiter.Artikelnummer))
 
         ' Found by the ISBN without dashes.
         Dim gefunden = ArtikelBase.Suchen("9783161484100", EingrenzungSuche.Keine, False)
