@@ -13,6 +13,16 @@ Module Program
             Console.Error.WriteLine("AccessHost <part.dll> <class> <method> [arguments...]")
             Return 2
         End If
+        ' As .NET outside a debugger: no check of calls to a window's handle from another thread. The parts switch the
+        ' check back on after their own calls, and Mono's X11 driver, unlike Windows, reads the windows of every thread
+        ' in any thread's message loop (the parts' DoEvents and the host's own), so the host keeps it off.
+        Dim ohnePruefung As New Threading.Thread(Sub()
+                                                    Do
+                                                        Control.CheckForIllegalCrossThreadCalls = Debugger.IsAttached
+                                                        Threading.Thread.Sleep(5)
+                                                    Loop
+                                                End Sub) With {.IsBackground = True}
+        ohnePruefung.Start()
         Dim teil As Assembly = Assembly.LoadFrom(args(0))
         AddHandler AppDomain.CurrentDomain.AssemblyResolve,
             Function(s, e) As Assembly
@@ -24,6 +34,10 @@ Module Program
         Dim access As Microsoft.Office.Interop.Access.Application = CreateObject("Access.Application")
         access.Makros("AccessGetADOConnection") = Function(a) verbindung
         access.Makros("GetAccessCurrentProject") = Function(a) IO.Path.GetDirectoryName(IO.Path.GetFullPath(args(0)))
+        ' The front end's company (the registry key of all settings): the one the part's init names as its default,
+        ' else none, and the base reads "Evrovan".
+        Dim firma As String = ""
+        access.Makros("GetRegistryFirma") = Function(a) firma
         ' In the front end the base (Quatero.Basis.App) already holds the Access application, which
         ' the first part's Init handed to it; classes without an init of their own rely on that,
         ' their constructors too.
@@ -34,12 +48,23 @@ Module Program
         For Each init In {"Init", "setAccessObject", "setConnectionString"}
             Dim m As MethodInfo = klasse.GetType.GetMethod(init, BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase)
             If m IsNot Nothing Then
+                For Each p In m.GetParameters.Where(Function(x) x.IsOptional AndAlso x.Name.Contains("Firma"))
+                    firma = CStr(p.DefaultValue)
+                Next
                 ' A string is the connection, unless it names the registry company (then the part's own default).
                 m.Invoke(klasse, m.GetParameters.Select(Function(p) If(p.ParameterType Is GetType(String) AndAlso Not (p.IsOptional AndAlso p.Name.Contains("Firma")), CObj(verbindung), If(p.IsOptional, p.DefaultValue, access))).ToArray)
             End If
         Next
         If basis IsNot Nothing AndAlso basis.GetProperty("AccessApplication").GetValue(Nothing) Is Nothing Then basis.GetProperty("AccessApplication").SetValue(Nothing, access)
-        Dim ergebnis As Object = CallByName(klasse, args(2), CallType.Method, args.Skip(3).Cast(Of Object).ToArray)
+        ' A callback that the front end would hand (a delegate parameter the command line can't give) stays Nothing.
+        Dim argumente As New List(Of Object)(args.Skip(3))
+        Dim aufruf = klasse.GetType.GetMethods.FirstOrDefault(Function(x) x.Name.Equals(args(2), StringComparison.OrdinalIgnoreCase) AndAlso x.GetParameters.Length > argumente.Count)
+        If aufruf IsNot Nothing Then
+            For Each p In aufruf.GetParameters.Skip(argumente.Count).TakeWhile(Function(x) GetType([Delegate]).IsAssignableFrom(x.ParameterType))
+                argumente.Add(Nothing)
+            Next
+        End If
+        Dim ergebnis As Object = CallByName(klasse, args(2), CallType.Method, argumente.ToArray)
         If ergebnis IsNot Nothing Then Console.WriteLine(ergebnis)
         ' Access keeps running while the part's forms are open (on this thread or the parts' own); so does the host.
         Dim bis As Date = Now.AddSeconds(2)
