@@ -466,8 +466,8 @@ CREATE TABLE [dbo].[Druck_Formulartypen] (
     [FormTypID] INT NOT NULL,
     [Bezeichnung] VARCHAR(MAX) NULL,
     [Beschreibung] TEXT NULL,
-    [MailButtonAnzeigen] BIT NOT NULL,
-    [Flags] INT NOT NULL,
+    [MailButtonAnzeigen] BIT NOT NULL DEFAULT 0,
+    [Flags] INT NOT NULL DEFAULT 0,
     CONSTRAINT [PK_Druck_Formulartypen] PRIMARY KEY ([FormTypID])
 );
 GO

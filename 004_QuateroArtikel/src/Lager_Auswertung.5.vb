@@ -50,6 +50,39 @@ Partial Public Class Lager_Auswertung
         DruckDatenAnzeigen()
     End Sub
 
+    ''' <summary>
+    ''' Prints the list that the preview shows (the stock, the goods receipts or the inventory list)
+    ''' through the print engine, with the selection as its head.
+    ''' </summary>
+    Private Sub ListeDrucken(ByVal Inventur As Boolean)
+        DruckDatenAnzeigen(Inventur)
+        Dim Daten As DataTable = TryCast(grdDruckDaten.DataSource, DataTable)
+        If Daten Is Nothing OrElse Daten.Rows.Count = 0 Then
+            EvrovanMsgBox.Show("Für diese Auswahl gibt es keine Daten", EvrovanMsgBoxStyle.ButtonOKOnly)
+            Exit Sub
+        End If
+        Dim Vorlage As Lager_Listen.Vorlagen = If(Inventur, Lager_Listen.Vorlagen.Inventurliste, If(grpListenArt.GetSelectedValue = 4, Lager_Listen.Vorlagen.Wareneingang, Lager_Listen.Vorlagen.Bestandsliste))
+        Dim Kopf As New DataTable
+        Kopf.Columns.Add("Listenbezeichnung", GetType(String))
+        Kopf.Columns.Add("EingrenzungAnzeige", GetType(String))
+        Kopf.Rows.Add(Vorlage.ToString, String.Join(", ", EingrenzParameter.Select(Function(p) UtilString.NZ(p.Value, ""))))
+        Dim KopfDS As New DataSet, DetailDS As New DataSet
+        KopfDS.Tables.Add(Kopf)
+        DetailDS.Tables.Add(Daten.Copy())
+        Lager_Listen.FormulartypAnlegen(Vorlage, KopfDS, DetailDS)
+        Dim Druck As New quatero.Druckengine.clsDruckAllgemein(quatero.Druckengine.clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken,
+                                                               Quatero.Basis.App.ProgPfad.DatenPfad, Quatero.Basis.App.ProgPfad.LokalerPfad)
+        Druck.AddDocument(New quatero.Druckengine.clsAllgemeinerLLDatenProvider(Lager_Listen.FormularTyp, Vorlage, KopfDS, DetailDS, "Lager " & Vorlage.ToString), "Lager " & Vorlage.ToString)
+    End Sub
+
+    Private Sub btnDrucken_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnDrucken.Click
+        ListeDrucken(False)
+    End Sub
+
+    Private Sub btn_Inventur_Drucken_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_Inventur_Drucken.Click
+        ListeDrucken(True)
+    End Sub
+
     Private Sub btn_Inventur_Vorschau_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_Inventur_Vorschau.Click
         DruckDatenAnzeigen(True)
     End Sub

@@ -18,6 +18,24 @@ Public Class Lager_Listen
         EingangsDatum = 6
     End Enum
 
+    ''' <summary>The print engine's form type of the stock lists; its templates are the lists (Vorlagen).</summary>
+    Public Const FormularTyp As Integer = 5390
+
+    Public Enum Vorlagen
+        Bestandsliste = 1
+        Wareneingang = 2
+        Inventurliste = 3
+    End Enum
+
+    ''' <summary>
+    ''' Brings the form type of the stock lists and the template of the list Vorlage, with the
+    ''' variables of Kopf and the fields of Detail, into the database.
+    ''' </summary>
+    Public Shared Sub FormulartypAnlegen(ByVal Vorlage As Vorlagen, ByVal Kopf As DataSet, ByVal Detail As DataSet)
+        Call New quatero.Druckengine.clsCreateFormulartyp().CreateFormularTyp(Artikel_SqlConnector.SqlConnector.GetSqlCon, FormularTyp, Vorlage, 2, "$Daten$FORMULAR\Lager_" & Vorlage.ToString & ".lst",
+                                                                            "Lager.Listen", "Lagerlisten", Vorlage.ToString, Kopf, Detail)
+    End Sub
+
     Public Property WhereEingrenzung As String = "1=1"
     ''' <summary>1 article EK, 2 cheapest EK, 3 written-down EK (grpEkWahl).</summary>
     Public Property EkArt As Integer = 1

@@ -12,6 +12,7 @@ Public Class ArtikelTests
 
     Public Sub New(server As ServerFixture)
         clsDBConnect.SetDBConnectString(SqlConnect.ConnectionString)
+        Quatero.Basis.DataSets.clsDBConnect.SetDBConnectString(SqlConnect.ConnectionString)
         App.IsTest = True
         ZugriffRecht.CurrentUserId = 1
     End Sub
@@ -171,6 +172,52 @@ Public Class ArtikelTests
             Assert.Equal("N-100", Feld(Lager, "tbxBestellNr"))
             Assert.StartsWith("Rohrschelle verzinkt", Feld(Lager, "tbxKurztext"))
         End Using
+    End Sub
+
+    ''' <summary>What the List &amp; Label stand-in printed for the template Name (its text file in the local folder), waiting up to 30 s.</summary>
+    Private Shared Function Gedruckt(Name As String) As String
+        Dim Datei = IO.Path.Combine(IO.Path.GetTempPath(), Name & ".txt")
+        Dim Bis = Date.Now.AddSeconds(30)
+        While Not IO.File.Exists(Datei) AndAlso Date.Now < Bis
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Return IO.File.ReadAllText(Datei)
+    End Function
+
+    <Fact>
+    Public Sub TheStockAndInventoryListsPrintThroughThePrintEngine()
+        Dim ID = ArtikelAnlegen("0001", "P-100", "Flansch")
+        SqlConnect.RunSql("INSERT INTO LagerKopf (LagerArtikelIdent, Lagernummer, ArtikelIdent, BestellNr, HKZ, Lagerbestand, Inventurbestand) VALUES (9400, 1, " & ID & ", 'P-100', '0001', 6, 5)")
+        ' The templates stand in the data folder's FORMULAR folder (the designer makes them; here empty ones).
+        App.ProgPfad.DatenPfad = IO.Path.GetTempPath()
+        App.ProgPfad.LokalerPfad = IO.Path.GetTempPath()
+        IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "FORMULAR"))
+        For Each Liste In {"Lager_Bestandsliste", "Lager_Inventurliste"}
+            IO.File.Delete(IO.Path.Combine(IO.Path.GetTempPath(), Liste & ".txt"))
+            IO.File.WriteAllText(IO.Path.Combine(IO.Path.GetTempPath(), "FORMULAR", Liste & ".lst"), "")
+        Next
+        ' The printer dialog that a print opens is answered with "Drucken".
+        Dim Dialog As New Timer With {.Interval = 100}
+        AddHandler Dialog.Tick, Sub()
+                                    For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Name = "frmDruckerauswahl").ToList()
+                                        f.Controls.OfType(Of Button).First(Function(b) b.Text = "Drucken").PerformClick()
+                                    Next
+                                End Sub
+        Dialog.Start()
+        Using frm As New Lager_Auswertung
+            frm.Show()
+            For Each Name In {"tbx_VonBestellNr", "tbx_BisBestellNr"}
+                frm.Controls.Find(Name, True)(0).Text = "P-100"
+            Next
+            Klick(frm, "btnDrucken")
+            Assert.Matches("\[Row \d+\][^\[]*Bestellnr=P-100[^\[]*LagerBestand=6", Gedruckt("Lager_Bestandsliste"))
+            Dim Tabs = CType(frm.Controls.Find("Tabs", True)(0), TabControl)
+            Tabs.SelectedTab = Tabs.TabPages("tabInventur")
+            Klick(frm, "btn_Inventur_Drucken")
+            Assert.Matches("\[Row \d+\][^\[]*Bestellnr=P-100[^\[]*InventurBestand=5", Gedruckt("Lager_Inventurliste"))
+        End Using
+        Dialog.Dispose()
     End Sub
 
 End Class
