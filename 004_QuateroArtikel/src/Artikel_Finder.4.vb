@@ -42,6 +42,15 @@ Partial Public Class Artikel_Finder
         Einklappen.Text = If(HauptContainer.Panel1Collapsed, ">>>", "<<<")
     End Sub
 
+    ''' <summary>A right click on the window's free areas offers its layout: the orientation and the collapsed search area.</summary>
+    Private Sub Layout_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Me.MouseDown, HauptContainer.MouseDown, SplitContainer1.MouseClick
+        If e.Button <> MouseButtons.Right Then Exit Sub
+        Dim PopUp As New Quatero.Basis.Forms.PopUp(Me)
+        PopUp.AddItem("Ausrichtung wechseln", AddressOf Ausrichtung_Click)
+        PopUp.AddItem(If(HauptContainer.Panel1Collapsed, "Suche einblenden", "Suche einklappen"), AddressOf Einklappen_Click)
+        PopUp.Show()
+    End Sub
+
     Private Sub HauptContainer_SplitterMoved(ByVal sender As Object, ByVal e As SplitterEventArgs) Handles HauptContainer.SplitterMoved
         MerkePosSplitterContainer01 = HauptContainer.SplitterDistance
     End Sub

@@ -34,6 +34,44 @@ Partial Public Class LagerMain
         LagerDispoInfoAkt(New Quatero.Lager.Lager_Funktionen.DatenBerechnen(clsLagerDaten))
     End Sub
 
+    ''' <summary>
+    ''' Reads the file of the chosen mobile scanner (Artikel_MobilScannerImport.Datei: one reading
+    ''' a line, "BestellNr;Menge" or "BestellNr;Menge;HKZ", the shown article's dealer when none)
+    ''' and books each reading into the shown store as chosen (1 receipt, 2 issue, 5 absolute
+    ''' stock) with the commission and delivery note; the file read is renamed to *.gelesen.
+    ''' </summary>
+    Private Sub btnScannerLesenStart_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnScannerLesenStart.Click
+        Dim Datei As String = UtilString.NZ(Daten.Artikel_SqlConnector.SqlConnector.DLookUp("Datei", "Artikel_MobilScannerImport", "ID=" & UtilInt.NZ(cbxMobilerScanner.SelectedValue, 0)), "")
+        If Not IO.File.Exists(Datei) Then
+            EvrovanMsgBox.Show("Es liegen keine Daten des Scanners vor", EvrovanMsgBoxStyle.ButtonOKOnly)
+            Exit Sub
+        End If
+        For Each Zeile As String In IO.File.ReadAllLines(Datei)
+            Dim Teile() As String = Zeile.Split(";"c)
+            If Teile.Length < 2 OrElse Teile(0).Trim = "" Then Continue For
+            Dim Buch As New Quatero.Lager.Buchen(AktuellesLager, If(Teile.Length > 2, Teile(2).Trim, m_AktHKZ), Teile(0).Trim, True)
+            Buch.BuchMenge = UtilDouble.NZ(Teile(1).Trim, 0)
+            Buch.BuchDatum = Now
+            Buch.Kommission = UtilString.NZ(cbxKommissionScanner.Text)
+            Buch.LieferscheinNr = UtilString.NZ(tbxLieferscheinnummer_Scanner.Text)
+            Buch.AbgangsOrt = "Lager"
+            Select Case grpScannerBuchungsart.GetSelectedValue
+                Case 5
+                    Buch.Absolut(True)
+                Case 2
+                    Buch.BuchungsArt = Quatero.Lager.Buchen.BuchArt.Abgang
+                    Buch.Buchen(True)
+                Case Else
+                    Buch.BuchungsArt = Quatero.Lager.Buchen.BuchArt.Zugang
+                    Buch.Buchen(True)
+            End Select
+        Next
+        IO.File.Delete(Datei & ".gelesen")
+        IO.File.Move(Datei, Datei & ".gelesen")
+        tbxScannerDatum.Text = CStr(Now)
+        AktuellenBestandAnzeigen(0)
+    End Sub
+
     Private Sub btnLsSuche_Scanner_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnLsSuche_Scanner.Click
         LieferscheineAnzeigen(tbxLieferscheinnummer_Scanner.Text)
     End Sub

@@ -220,4 +220,65 @@ Public Class ArtikelTests
         Dialog.Dispose()
     End Sub
 
+    ''' <summary>The finder on the article of dealer 0001 with order number BestellNr, its stock window opened (btnLager).</summary>
+    Private Shared Function LagerFenster(Finder As Artikel_Finder, BestellNr As String) As Form
+        Finder.Show()
+        Finder.SucheVonAussenStarten("0001", BestellNr, True)
+        CType(Finder.GetType().GetField("_btnLager", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Finder), ToolStripButton).PerformClick()
+        Return CType(Finder.Controls.Find("sfhLagerBearbeitung", True)(0), Quatero.Controls.SubFormHolder).SubForm
+    End Function
+
+    <Fact>
+    Public Sub TheScannerReadBooksTheScannersReadingsIntoTheStore()
+        Dim ID = ArtikelAnlegen("0001", "S-100", "Muffe")
+        SqlConnect.RunSql("INSERT INTO LagerKopf (LagerArtikelIdent, Lagernummer, ArtikelIdent, BestellNr, HKZ, Lagerbestand) VALUES (9500, 1, " & ID & ", 'S-100', '0001', 1)")
+        Dim Datei = IO.Path.Combine(IO.Path.GetTempPath(), "scanner" & Process.GetCurrentProcess().Id & ".csv")
+        IO.File.WriteAllLines(Datei, {"S-100;4", "S-100;2"})
+        SqlConnect.RunSql("INSERT INTO Artikel_MobilScannerImport (ImportArt, Datei) VALUES ('MDE', '" & Datei & "')")
+        SqlConnect.RunSql("IF NOT EXISTS (SELECT 1 FROM Lager WHERE Nummer = 1) INSERT INTO Lager (Nummer, Bezeichnung) VALUES (1, 'Hauptlager')")
+        Using Finder = Artikel_Finder.Create()
+            Dim Lager = LagerFenster(Finder, "S-100")
+            ' The window's controls freed as Bearbeiten frees them (its movement grid names the
+            ' column Ek_Preis, which Mono's grid, unlike Windows', looks up case-sensitively).
+            CType(Lager, Quatero.Basis.Forms.EvrovanForm).EvrovanFormContorlsEnabledOption.ControlsEnabled = True
+            CType(Lager.Controls.Find("cbxMobilerScanner", True)(0), ComboBox).SelectedIndex = 0
+            CType(Lager.Controls.Find("EvrovanRadioButton11", True)(0), RadioButton).Checked = True
+            Dim Tabs = CType(Lager.Controls.Find("TabLagerDaten", True)(0), TabControl)
+            Tabs.SelectedTab = Tabs.TabPages("TabScanner")
+            ' Each booking confirms itself ("Gebucht").
+            Dim Gebucht As New Timer With {.Interval = 50}
+            AddHandler Gebucht.Tick, Sub()
+                                         For Each dlg In Application.OpenForms.OfType(Of Quatero.Basis.Forms.EvrovanMsgBox).Where(Function(f) f.Visible).ToList()
+                                             dlg.Controls.Find("btnOK", True).OfType(Of Button).First().PerformClick()
+                                         Next
+                                     End Sub
+            Gebucht.Start()
+            Klick(Lager, "btnScannerLesenStart")
+            Gebucht.Dispose()
+        End Using
+        Assert.Equal(7.0, CDbl(SqlConnect.GetData("SELECT Lagerbestand FROM LagerKopf WHERE LagerArtikelIdent = 9500").Rows(0)(0)))
+        Assert.True(IO.File.Exists(Datei & ".gelesen"))
+    End Sub
+
+    <Fact>
+    Public Sub TheStockWindowOpensTheStoreSettingsAndShowsTheStoreAddedThere()
+        ArtikelAnlegen("0001", "V-100", "Nippel")
+        Dim Vorgaben As New Timer With {.Interval = 100}
+        AddHandler Vorgaben.Tick, Sub()
+                                      For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) TypeOf x Is Lager_Vorgaben).ToList()
+                                          Klick(f, "btnLagerDazu")
+                                          f.Close()
+                                      Next
+                                  End Sub
+        Using Finder = Artikel_Finder.Create()
+            Dim Lager = LagerFenster(Finder, "V-100")
+            Dim Läger = CType(Lager.Controls.Find("cbxLager", True)(0), ComboBox)
+            Dim Vorher = Läger.Items.Count
+            Vorgaben.Start()
+            Klick(Lager, "btnLagerDazu")
+            Vorgaben.Dispose()
+            Assert.Equal(Vorher + 1, Läger.Items.Count)
+        End Using
+    End Sub
+
 End Class
