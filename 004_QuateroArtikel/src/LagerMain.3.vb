@@ -333,6 +333,11 @@ Partial Public Class LagerMain
         End If
     End Sub
 
+    Private Sub ArtikelDazu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        LagerSatzAnlegen()
+    End Sub
+
     ''' <summary>The stores and the stock settings (Lager_Vorgaben); the store lists then show the stores added there.</summary>
     Private Sub btnLagerDazu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLagerDazu.Click
         Using frm As New Lager_Vorgaben
