@@ -12,6 +12,7 @@ Public Class ArtikelTests
 
     Public Sub New(server As ServerFixture)
         clsDBConnect.SetDBConnectString(SqlConnect.ConnectionString)
+        Quatero.Basis.DataSets.clsDBConnect.SetDBConnectString(SqlConnect.ConnectionString)
         App.IsTest = True
         ZugriffRecht.CurrentUserId = 1
     End Sub
@@ -170,6 +171,113 @@ Public Class ArtikelTests
             Dim Lager = CType(Finder.Controls.Find("sfhLagerBearbeitung", True)(0), Quatero.Controls.SubFormHolder).SubForm
             Assert.Equal("N-100", Feld(Lager, "tbxBestellNr"))
             Assert.StartsWith("Rohrschelle verzinkt", Feld(Lager, "tbxKurztext"))
+        End Using
+    End Sub
+
+    ''' <summary>What the List &amp; Label stand-in printed for the template Name (its text file in the local folder), waiting up to 30 s.</summary>
+    Private Shared Function Gedruckt(Name As String) As String
+        Dim Datei = IO.Path.Combine(IO.Path.GetTempPath(), Name & ".txt")
+        Dim Bis = Date.Now.AddSeconds(30)
+        While Not IO.File.Exists(Datei) AndAlso Date.Now < Bis
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Return IO.File.ReadAllText(Datei)
+    End Function
+
+    <Fact>
+    Public Sub TheStockAndInventoryListsPrintThroughThePrintEngine()
+        Dim ID = ArtikelAnlegen("0001", "P-100", "Flansch")
+        SqlConnect.RunSql("INSERT INTO LagerKopf (LagerArtikelIdent, Lagernummer, ArtikelIdent, BestellNr, HKZ, Lagerbestand, Inventurbestand) VALUES (9400, 1, " & ID & ", 'P-100', '0001', 6, 5)")
+        ' The templates stand in the data folder's FORMULAR folder (the designer makes them; here empty ones).
+        App.ProgPfad.DatenPfad = IO.Path.GetTempPath()
+        App.ProgPfad.LokalerPfad = IO.Path.GetTempPath()
+        IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "FORMULAR"))
+        For Each Liste In {"Lager_Bestandsliste", "Lager_Inventurliste"}
+            IO.File.Delete(IO.Path.Combine(IO.Path.GetTempPath(), Liste & ".txt"))
+            IO.File.WriteAllText(IO.Path.Combine(IO.Path.GetTempPath(), "FORMULAR", Liste & ".lst"), "")
+        Next
+        ' The printer dialog that a print opens is answered with "Drucken".
+        Dim Dialog As New Timer With {.Interval = 100}
+        AddHandler Dialog.Tick, Sub()
+                                    For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Name = "frmDruckerauswahl").ToList()
+                                        f.Controls.OfType(Of Button).First(Function(b) b.Text = "Drucken").PerformClick()
+                                    Next
+                                End Sub
+        Dialog.Start()
+        Using frm As New Lager_Auswertung
+            frm.Show()
+            For Each Name In {"tbx_VonBestellNr", "tbx_BisBestellNr"}
+                frm.Controls.Find(Name, True)(0).Text = "P-100"
+            Next
+            Klick(frm, "btnDrucken")
+            Assert.Matches("\[Row \d+\][^\[]*Bestellnr=P-100[^\[]*LagerBestand=6", Gedruckt("Lager_Bestandsliste"))
+            Dim Tabs = CType(frm.Controls.Find("Tabs", True)(0), TabControl)
+            Tabs.SelectedTab = Tabs.TabPages("tabInventur")
+            Klick(frm, "btn_Inventur_Drucken")
+            Assert.Matches("\[Row \d+\][^\[]*Bestellnr=P-100[^\[]*InventurBestand=5", Gedruckt("Lager_Inventurliste"))
+        End Using
+        Dialog.Dispose()
+    End Sub
+
+    ''' <summary>The finder on the article of dealer 0001 with order number BestellNr, its stock window opened (btnLager).</summary>
+    Private Shared Function LagerFenster(Finder As Artikel_Finder, BestellNr As String) As Form
+        Finder.Show()
+        Finder.SucheVonAussenStarten("0001", BestellNr, True)
+        CType(Finder.GetType().GetField("_btnLager", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Finder), ToolStripButton).PerformClick()
+        Return CType(Finder.Controls.Find("sfhLagerBearbeitung", True)(0), Quatero.Controls.SubFormHolder).SubForm
+    End Function
+
+    <Fact>
+    Public Sub TheScannerReadBooksTheScannersReadingsIntoTheStore()
+        Dim ID = ArtikelAnlegen("0001", "S-100", "Muffe")
+        SqlConnect.RunSql("INSERT INTO LagerKopf (LagerArtikelIdent, Lagernummer, ArtikelIdent, BestellNr, HKZ, Lagerbestand) VALUES (9500, 1, " & ID & ", 'S-100', '0001', 1)")
+        Dim Datei = IO.Path.Combine(IO.Path.GetTempPath(), "scanner" & Process.GetCurrentProcess().Id & ".csv")
+        IO.File.WriteAllLines(Datei, {"S-100;4", "S-100;2"})
+        SqlConnect.RunSql("INSERT INTO Artikel_MobilScannerImport (ImportArt, Datei) VALUES ('MDE', '" & Datei & "')")
+        SqlConnect.RunSql("IF NOT EXISTS (SELECT 1 FROM Lager WHERE Nummer = 1) INSERT INTO Lager (Nummer, Bezeichnung) VALUES (1, 'Hauptlager')")
+        Using Finder = Artikel_Finder.Create()
+            Dim Lager = LagerFenster(Finder, "S-100")
+            ' The window's controls freed as Bearbeiten frees them (its movement grid names the
+            ' column Ek_Preis, which Mono's grid, unlike Windows', looks up case-sensitively).
+            CType(Lager, Quatero.Basis.Forms.EvrovanForm).EvrovanFormContorlsEnabledOption.ControlsEnabled = True
+            CType(Lager.Controls.Find("cbxMobilerScanner", True)(0), ComboBox).SelectedIndex = 0
+            CType(Lager.Controls.Find("EvrovanRadioButton11", True)(0), RadioButton).Checked = True
+            Dim Tabs = CType(Lager.Controls.Find("TabLagerDaten", True)(0), TabControl)
+            Tabs.SelectedTab = Tabs.TabPages("TabScanner")
+            ' Each booking confirms itself ("Gebucht").
+            Dim Gebucht As New Timer With {.Interval = 50}
+            AddHandler Gebucht.Tick, Sub()
+                                         For Each dlg In Application.OpenForms.OfType(Of Quatero.Basis.Forms.EvrovanMsgBox).Where(Function(f) f.Visible).ToList()
+                                             dlg.Controls.Find("btnOK", True).OfType(Of Button).First().PerformClick()
+                                         Next
+                                     End Sub
+            Gebucht.Start()
+            Klick(Lager, "btnScannerLesenStart")
+            Gebucht.Dispose()
+        End Using
+        Assert.Equal(7.0, CDbl(SqlConnect.GetData("SELECT Lagerbestand FROM LagerKopf WHERE LagerArtikelIdent = 9500").Rows(0)(0)))
+        Assert.True(IO.File.Exists(Datei & ".gelesen"))
+    End Sub
+
+    <Fact>
+    Public Sub TheStockWindowOpensTheStoreSettingsAndShowsTheStoreAddedThere()
+        ArtikelAnlegen("0001", "V-100", "Nippel")
+        Dim Vorgaben As New Timer With {.Interval = 100}
+        AddHandler Vorgaben.Tick, Sub()
+                                      For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) TypeOf x Is Lager_Vorgaben).ToList()
+                                          Klick(f, "btnLagerDazu")
+                                          f.Close()
+                                      Next
+                                  End Sub
+        Using Finder = Artikel_Finder.Create()
+            Dim Lager = LagerFenster(Finder, "V-100")
+            Dim Läger = CType(Lager.Controls.Find("cbxLager", True)(0), ComboBox)
+            Dim Vorher = Läger.Items.Count
+            Vorgaben.Start()
+            Klick(Lager, "btnLagerDazu")
+            Vorgaben.Dispose()
+            Assert.Equal(Vorher + 1, Läger.Items.Count)
         End Using
     End Sub
 
