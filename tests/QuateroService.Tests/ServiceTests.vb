@@ -105,4 +105,24 @@ Public Class ServiceTests
             Assert.Equal(0, reg.GetKundenInformation().Arbeitsplätze)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub AfterLoginTheUserIsAskedOnceAndAnUnansweredQuestionWaitsUntilTomorrow()
+        VorgabeInt.SaveVorgabewert("EvrovanKundenNr", 4711)
+        Dim provider As New SupportInfoProvider
+        Dim gefragt As New List(Of String)
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
+                                       gefragt.Add(f.GetType().Name)
+                                       f.Close()
+                                   Next
+                               End Sub
+        timer.Start()
+        ' The question window (closed without an answer: ask tomorrow), then nothing on the same day.
+        Assert.False(provider.CheckSendInformationNow())
+        Assert.False(provider.CheckSendInformationNow())
+        timer.Stop()
+        Assert.Equal({"SupportInfoFrage"}, gefragt)
+    End Sub
 End Class
