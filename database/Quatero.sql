@@ -11127,7 +11127,6 @@ GO
 -- each received time (ZeitErf_GetTOMTOMBuchungen still answers the hours booked that day under the same name).
 ALTER TABLE ZeitErf_TOMTOMBuchungen ADD TagesIstAZ float NULL
 GO
-=======
 -- issue 21 (H4): the tables of the stock window's mobile scanner (LagerMain_Load's list of scanners,
 -- btnScannerLesenStart) and of the article search window's note lists.
 -- Artikel_MobilScannerImport: one mobile scanner: its name (ImportArt) and the file it leaves its
@@ -11143,4 +11142,10 @@ IF OBJECT_ID(N'dbo.Artikel_Suche_Notizen_Elemente') IS NULL
 CREATE TABLE [dbo].[Artikel_Suche_Notizen_Elemente] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [KopfID] INT NOT NULL, [ArtikelID] INT NULL,
     [HKZ] VARCHAR(255) NULL, [BestellNr] VARCHAR(255) NULL, [Kurztext] VARCHAR(255) NULL, [Notiz] VARCHAR(MAX) NULL)
 GO
->>>>>>> h4
+-- issue 23 (H9): MeMe_ProjektInfos, the projects that the digital project folders know (022's
+-- clsProjektauftrag and 054's clsRegieauftrag ask it, through 092's print data providers, whether
+-- the print preview offers "an MemoMeister senden" (Typ 0) or "an Craftnote senden" (Typ 1)).
+IF OBJECT_ID(N'dbo.MeMe_ProjektInfos') IS NULL
+CREATE TABLE [dbo].[MeMe_ProjektInfos] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Typ] INT NOT NULL,
+    [Art] NVARCHAR(1) NOT NULL, [ProjektNummer] NVARCHAR(50) NOT NULL)
+GO

@@ -13,14 +13,15 @@ Public Class VorgabeMainForm
 
 
     ''' <summary>
-    ''' Shared by all instances; BaumBilder must be assigned before construction, because LoadBaum
-    ''' reads it from the constructor.
+    ''' Shared by all instances; LoadBaum reads it from the constructor. Unless a caller hands in
+    ''' its own list, it is the program's menu pictures (FormsCore's BilderCore).
     ''' </summary>
     Private Shared s_BaumBilder As ImageList
     Private Shared s_ButtonBilder As ImageList
 
     Public Shared Property BaumBilder As ImageList
         Get
+            If s_BaumBilder Is Nothing Then s_BaumBilder = New Quatero.Basis.FormsCore.BilderCore().ImageListMenueImage
             Return s_BaumBilder
         End Get
         Set(ByVal value As ImageList)

@@ -16,6 +16,7 @@ Imports System.Xml
 
 Public Class clsProjektauftragDatenProvider
     Inherits clsBaseProjektRegieDatenProvider
+    Implements ICraftnoteQuelle, IMemoMeisterQuelle
     Private intAntwortAusgabeVorhandeneGAEBTexte As Integer = 0
     Public Property MehrereAngeboteMöglich As Boolean = False
 
@@ -790,6 +791,50 @@ Public Class clsProjektauftragDatenProvider
         Return String.Format(C, "{0}", dblW)
 
     End Function
+
+#Region "Digitale Projektmappe: the project's data for Craftnote and MemoMeister (clsProjektauftrag)"
+    Private Function Projekt() As clsProjektauftrag
+        Dim P As New clsProjektauftrag
+        P.SetAuftragDaten(Me.AuftragNr, Me.AuftragStatus, Me.SonstKey)
+        Return P
+    End Function
+
+    Private ReadOnly Property Projektmappe_AuftragNr As String Implements ICraftnoteQuelle.AuftragNr, IMemoMeisterQuelle.AuftragNr
+        Get
+            Return Me.AuftragNr
+        End Get
+    End Property
+
+    Private ReadOnly Property Projektmappe_Beschreibung As String Implements ICraftnoteQuelle.Beschreibung, IMemoMeisterQuelle.Beschreibung
+        Get
+            Return Projektbezeichnung
+        End Get
+    End Property
+
+    Private ReadOnly Property Craftnote_Zielverzeichnis As String Implements ICraftnoteQuelle.Zielverzeichnis
+        Get
+            Return Projekt.CraftnoteZielverzeichnis
+        End Get
+    End Property
+
+    Private ReadOnly Property MemoMeister_Zielverzeichnis As String Implements IMemoMeisterQuelle.Zielverzeichnis
+        Get
+            Return Projekt.MemoMeisterZielverzeichnis
+        End Get
+    End Property
+
+    Private ReadOnly Property CraftDatenVorhanden As Boolean Implements ICraftnoteQuelle.CraftDatenVorhanden
+        Get
+            Return Projekt.CraftnoteDatenVorhanden
+        End Get
+    End Property
+
+    Private ReadOnly Property MemoMeisterDatenVorhanden As Boolean Implements IMemoMeisterQuelle.MemoMeisterDatenVorhanden
+        Get
+            Return Projekt.MemoMeisterDatenVorhanden
+        End Get
+    End Property
+#End Region
 
     Public Overrides Function GetZUGFeRDXMLDatei(DebugWriter As IDebugOutput, PDFDateiname As String) As String
         Dim Document As New XmlDocument

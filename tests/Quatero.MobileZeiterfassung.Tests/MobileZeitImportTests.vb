@@ -44,7 +44,6 @@ Public Class MobileZeitImportTests
         SqlConnect.RunSql("INSERT INTO Adressen (Nummer, Gruppe, SuchName) VALUES (813, 4, 'Büro')")   ' no mobile, no fitter
         SqlConnect.RunSql("INSERT INTO MZeitGruppe (Nr, Name) VALUES (0, 'Alle')")
         SqlConnect.RunSql("INSERT INTO MZeitGruppe (Nr, Name) VALUES (5, 'Bau')")
-        Quatero.Basis.Vorgaben.VorgabeMainForm.BaumBilder = New ImageList   ' the program's tree pictures, handed in by its main window
         Using Fenster As New frmMain
             Fenster.Show()   ' the groups and, as group 0, all fitters
             Dim Grid = Function(Name As String) CType(GetType(frmMain).GetProperty(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Fenster), DataGridView)

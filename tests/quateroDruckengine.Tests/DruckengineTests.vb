@@ -61,6 +61,29 @@ Public Class DruckengineTests
         Assert.Matches("\[Row \d+\][^\[]*Bezeichnung=Thermostat", text)
     End Sub
 
+    ''' <summary>
+    ''' The print preview's branches "an Craftnote senden" and "an MemoMeister senden" ask the
+    ''' print data for ICraftnoteQuelle / IMemoMeisterQuelle: a project's print data answer through
+    ''' the project, for a project that the digital folder knows (Typ 1 Craftnote, Typ 0 MemoMeister).
+    ''' </summary>
+    <Fact>
+    Public Sub DieDruckdatenEinesProjektsSindQuelleFürCraftnoteUndMemoMeister()
+        For Each Name In {"CraftnoteGlobal", "CraftnoteAktiv", "MemoMeisterAktiv", "MemoMeisterLoggedIn"}
+            Quatero.Basis.Vorgaben.Vorgabe.SaveVorgabewert(Name, "True")
+        Next
+        Sql("INSERT INTO MeMe_ProjektInfos (Typ, Art, ProjektNummer) VALUES (1, 'P', 'P-7')")
+        Dim Druckdaten = Function(Nr As String) As Object
+                             Return New clsProjektauftragDatenProvider(Nr, "", Quatero.Basis.evrovanProjektauftrag.TypAuftragStatus.StatusAuftragBestätigung, 1,
+                                                                       Quatero.Basis.evrovanProjektauftrag.TypMengenHerkunft.MengeAusMengenSpalte, Nothing)
+                         End Function
+        Dim P7 = Druckdaten("P-7")
+        Assert.True(CType(P7, Interfaces.ICraftnoteQuelle).CraftDatenVorhanden)
+        Assert.Equal("P-7", CType(P7, Interfaces.ICraftnoteQuelle).AuftragNr)
+        Assert.False(CType(P7, Interfaces.IMemoMeisterQuelle).MemoMeisterDatenVorhanden)
+        Assert.False(CType(Druckdaten("P-8"), Interfaces.ICraftnoteQuelle).CraftDatenVorhanden)
+        Sql("DELETE FROM Auftrag_StandardTexte_Details")   ' the print data store their standard texts when made
+    End Sub
+
     <Fact>
     Public Sub EinFormulartypWirdMitVorlageUndSchachtAngelegtUndNurUmbenannt()
         clsCreateFormulartyp.CreateFormulartyp_TabellenPruefen(5001, "Test.Formular", 1, "1. Vorlage", "Test.lst")
