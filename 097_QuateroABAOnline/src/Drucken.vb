@@ -5,7 +5,7 @@ Imports quatero.Druckengine.Interfaces.Datentypen
 ''' <summary>
 ''' Prints a small order (KleinteilKopf) of the online orders through the print engine: on screen
 ''' (Vorschau) or to the printer. The customer service loads it by name as its IRegieDruckProvider;
-''' the online order form hands itself in, so the engine can take the signature on it.
+''' an order printed from the online order form is signed in the preview on the signature pad.
 ''' </summary>
 Public Class Drucken
     Implements RegieDaten.IRegieDruckProvider
@@ -37,7 +37,7 @@ Public Class Drucken
         Dim Art As Integer = UtilInt.NZ(RegieDaten.RegieAuftrag.SqlConnector.DLookUp("Art", "KleinteilKopf", "Nummer='" & Replace(m_Vorgang, "'", "''") & "'"))
         Dim Modus = If(m_Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Vorschau, clsLLDruckDatenEmpfänger.evrovanDruckAusgabeModus.Drucken)
         Dim engine As New evrovanDruckengine
-        engine.AusgabeRegievorgang(RegieDaten.AllgemeineFunktionen.GetProgId(), m_Vorgang, Art, Modus, RegieFormNummer, DruckVorlage, m_Form,
+        engine.AusgabeRegievorgang(RegieDaten.AllgemeineFunktionen.GetProgId(), m_Vorgang, Art, Modus, RegieFormNummer, DruckVorlage, If(m_Form Is Nothing, Nothing, New Unterschrift.Unterschriftenpad),
                                    TypPreviewAnzeigeOptionen.AlleMöglichkeiten, DruckSpezialVariablen, False, Not RechnungsAdresseDrucken)
     End Sub
 
