@@ -6018,6 +6018,14 @@ INSERT INTO System_Hauptmenü (ProfilID, ButtonKey, ButtonText, ButtonImageKey, 
     (1, N'Kreditoren', N'Kreditoren', N'Kreditoren', 7), (1, N'Bugliste', N'Bugliste', N'Logeintrag', 8)
 GO
 
+-- issue 23 (H9): MeMe_ProjektInfos, the projects that the digital project folders know, Typ 0
+-- MemoMeister, Typ 1 Craftnote (022's clsProjektauftrag and 054's clsRegieauftrag ask it; through a
+-- project's print data it decides whether the print preview offers "an ... senden").
+IF OBJECT_ID(N'dbo.MeMe_ProjektInfos') IS NULL
+CREATE TABLE [dbo].[MeMe_ProjektInfos] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Typ] INT NOT NULL,
+    [Art] NVARCHAR(1) NOT NULL, [ProjektNummer] NVARCHAR(50) NOT NULL)
+GO
+
 -- 101 scheduler (tpConnect.GetWochenTermine/GetMonatsTermine): the appointments of the days
 -- @VonDatum to @BisDatum, in the columns of TP_GetTagestermine.
 CREATE PROCEDURE [dbo].[TP_GetWochentermine] @TypId int, @TerminArt int, @VonDatum datetime, @BisDatum datetime
@@ -11141,11 +11149,4 @@ GO
 IF OBJECT_ID(N'dbo.Artikel_Suche_Notizen_Elemente') IS NULL
 CREATE TABLE [dbo].[Artikel_Suche_Notizen_Elemente] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [KopfID] INT NOT NULL, [ArtikelID] INT NULL,
     [HKZ] VARCHAR(255) NULL, [BestellNr] VARCHAR(255) NULL, [Kurztext] VARCHAR(255) NULL, [Notiz] VARCHAR(MAX) NULL)
-GO
--- issue 23 (H9): MeMe_ProjektInfos, the projects that the digital project folders know (022's
--- clsProjektauftrag and 054's clsRegieauftrag ask it, through 092's print data providers, whether
--- the print preview offers "an MemoMeister senden" (Typ 0) or "an Craftnote senden" (Typ 1)).
-IF OBJECT_ID(N'dbo.MeMe_ProjektInfos') IS NULL
-CREATE TABLE [dbo].[MeMe_ProjektInfos] ([ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [Typ] INT NOT NULL,
-    [Art] NVARCHAR(1) NOT NULL, [ProjektNummer] NVARCHAR(50) NOT NULL)
 GO
