@@ -290,6 +290,19 @@ Public Class EvrovanDateTimePicker
         MyBase.New()
     End Sub
 
+    ''' <summary>
+    ''' A text sets the date, read in the current culture, as the Windows control does (Mono's control
+    ''' reads only its own display format and throws on any other, e.g. on Text = Date.Today).
+    ''' </summary>
+    Public Overrides Property Text As String
+        Get
+            Return MyBase.Text
+        End Get
+        Set(value As String)
+            If String.IsNullOrEmpty(value) Then MyBase.Text = value Else Me.Value = Date.Parse(value, Globalization.CultureInfo.CurrentCulture)
+        End Set
+    End Property
+
     Public Enum EvrovanDateTimeLevel As Integer
         Standard
         Tag
