@@ -1,7 +1,10 @@
 ' STAND-IN: the CFG export engine's service (Quatero.CFG.Service), an outside program that runs a
 ' CFG script or a compiled CFG DLL over a DataTable and answers with the text it produces. The
-' engine itself is not rebuilt: the scripts are not run, and each export answers with the table's
-' rows as plain text (one line a row, the column values tab-separated). Called members only.
+' engine itself is not rebuilt: the scripts are not run; an export through a compiled CFG DLL
+' (CFGVerarbeitungsService.DoExport) loads the DLL from its file and calls its class's setData with
+' the head, detail and foot tables handed in, as the engine does; every other export answers with
+' the table's rows as plain text (one line a row, the column values tab-separated). Called members
+' only.
 Imports System.Text
 
 ''' <summary>Stand-in: a DataTable's rows as plain text, in place of the engine's script output.</summary>
@@ -69,12 +72,28 @@ Public Class CFGVerarbeitungsService
         If Not IO.File.Exists(ScriptFile) Then Throw New IO.FileNotFoundException("CFG script not found", ScriptFile)
     End Sub
 
-    ''' <summary>Export of dt through the module DLL; answers with the rows as text (the DLL is not
-    ''' run). ErrorMsg stays empty.</summary>
-    Public Function DoExport(ByVal DLLFile As String, ByVal Arg2 As Object, ByVal dt As DataTable,
-                             ByVal Arg4 As Object, ByRef ErrorMsg As String) As String
+    ''' <summary>
+    ''' Export of dt through the module DLL: the DLL is loaded from its file and its class
+    ''' Quatero.CFGDLL.&lt;name&gt;.&lt;name&gt; (name: the file's) answers setData(Kopf, dt, Fuss, values).
+    ''' A DLL that is missing or has no such class answers with the rows as text; an error of the
+    ''' DLL comes back in ErrorMsg, with "".
+    ''' </summary>
+    Public Function DoExport(ByVal DLLFile As String, ByVal Kopf As Object, ByVal dt As DataTable,
+                             ByVal Fuss As Object, ByRef ErrorMsg As String) As String
         ErrorMsg = ""
-        Return TableText(dt)
+        Dim Datei As String = If(DLLFile, "").Replace("\"c, IO.Path.DirectorySeparatorChar)
+        If Not IO.File.Exists(Datei) Then Return TableText(dt)
+        Dim Name As String = IO.Path.GetFileNameWithoutExtension(Datei)
+        Dim Typ As Type = Reflection.Assembly.LoadFrom(Datei).GetTypes().FirstOrDefault(
+            Function(t) String.Equals(t.FullName, "Quatero.CFGDLL." & Name & "." & Name, StringComparison.OrdinalIgnoreCase))
+        Dim setData As Reflection.MethodInfo = If(Typ Is Nothing, Nothing, Typ.GetMethod("setData"))
+        If setData Is Nothing Then Return TableText(dt)
+        Try
+            Return CStr(setData.Invoke(If(setData.IsStatic, Nothing, Activator.CreateInstance(Typ)), {Kopf, dt, Fuss, New List(Of KeyValuePair(Of String, Object))}))
+        Catch ex As Reflection.TargetInvocationException
+            ErrorMsg = ex.InnerException.Message
+            Return ""
+        End Try
     End Function
 
 End Class

@@ -72,4 +72,23 @@ Public Class AB_WarenkorbTests
         Assert.Contains("<Lieferwoche>23</Lieferwoche>", xml)
         Assert.Contains("<Lieferjahr>2026</Lieferjahr>", xml)
     End Sub
+
+    <Fact>
+    Public Sub DieExportEngineLaedtDenWarenkorbAusDemCFGDLLSOrdnerUndRuftIhnAuf()
+        ' The program's local CFGDLLS folder, with the DLL as the build leaves it.
+        Dim Ordner = IO.Path.Combine(IO.Path.GetTempPath(), "CFGDLLS" & Process.GetCurrentProcess().Id)
+        IO.Directory.CreateDirectory(Ordner)
+        Dim Dll = IO.Path.Combine(Ordner, "AB_Warenkorb.dll")
+        IO.File.Copy(GetType(AB_Warenkorb).Assembly.Location, Dll, True)
+        Dim Fehler As String = Nothing
+
+        Dim xml = New Quatero.CFG.Service.CFGVerarbeitungsService().DoExport(Dll, Kopf("Spedition", "2026-06-01"), Positionen(), New DataTable, Fehler)
+
+        Assert.Equal("", Fehler)
+        Assert.Contains("<VorgangNr>4711</VorgangNr>", xml)
+        Assert.Contains("<Lieferdatum>2026-06-01</Lieferdatum>", xml)
+        ' Without a head the DLL fails, and the engine hands its error back.
+        Assert.Equal("", New Quatero.CFG.Service.CFGVerarbeitungsService().DoExport(Dll, Nothing, Positionen(), Nothing, Fehler))
+        Assert.NotEqual("", Fehler)
+    End Sub
 End Class
