@@ -15,6 +15,46 @@ CREATE TABLE ZugriffsRechte (
     [Berechtigt] bit NOT NULL DEFAULT (0),
     PRIMARY KEY ([Nummer], [RechtID]))
 GO
+-- issue 22: the access rights' names for the rights page (frmZugriffRecht, 049): one row per right
+-- of ZugriffRecht.ZurgriffsRechtTyp (its ID, its name as the description, sorted by ID).
+CREATE TABLE ZugriffsRechteBeschreibung (
+    [ID] int NOT NULL PRIMARY KEY, [Beschreibung] nvarchar(255) NULL, [Hilfetext] nvarchar(max) NULL,
+    [SortID] int NULL, [Anzeigen] bit NOT NULL DEFAULT (1))
+GO
+INSERT INTO ZugriffsRechteBeschreibung (ID, Beschreibung, SortID, Anzeigen) VALUES
+    (1, N'EKPreise ansehen', 1, 1), (2, N'EKPreise bearbeiten', 2, 1), (3, N'VKbearbeiten', 3, 1),
+    (4, N'Artikel öffnen', 4, 1), (5, N'Kasse', 5, 1), (8, N'Administration', 8, 1),
+    (9, N'Zugriffrechte bearbeiten', 9, 1), (10, N'Benutzer bearbeiten', 10, 1), (11, N'Kasse Storno', 11, 1),
+    (12, N'Wärmebedarfsberechnung', 12, 1), (13, N'Heizkörper Auslegung', 13, 1), (14, N'Einrohr Auslegung', 14, 1),
+    (15, N'Flächenauszug Fußbodenheizung', 15, 1), (16, N'Rohrnetzberechnung Zweirohr', 16, 1),
+    (17, N'Brauchwasser Berechnung', 17, 1), (18, N'Abwasser Berechnung', 18, 1), (19, N'Adreß Kundendatei', 19, 1),
+    (20, N'Artikel Leistungstexte', 20, 1), (21, N'DataNorm', 21, 1), (22, N'Zusatzmodul Kundendienst', 22, 1),
+    (23, N'MESS Schnittstelle', 23, 1), (24, N'Rapport Regieaufträge', 24, 1), (25, N'Energieberatung', 25, 1),
+    (26, N'Objektverwaltung Auftragsbearbeitung', 26, 1), (27, N'Planung Projektierung', 27, 1),
+    (28, N'GAEB Verarbeitung', 28, 1), (29, N'Preisspiegel', 29, 1), (30, N'Kalkulation Überschußrechnung', 30, 1),
+    (31, N'Kalkulation Deckungsbeitrag', 31, 1), (32, N'Bestellung Bestellüberwachung', 32, 1),
+    (33, N'Warenlogistik Lagerführung', 33, 1), (34, N'Aufmaßerfassung', 34, 1),
+    (35, N'Objektüberwachung Baustellenfortschreibung', 35, 1), (36, N'Statistik Objektüberwachung', 36, 1),
+    (37, N'Kreditoren', 37, 1), (38, N'Debitoren', 38, 1), (39, N'Kassenbuch Zahlungsverkehr', 39, 1),
+    (40, N'Terminplaner', 40, 1), (41, N'Personal ansehen', 41, 1), (42, N'Barcode Verarbeitung', 42, 1),
+    (43, N'ProgrammeinstellungenÄndern', 43, 1), (44, N'TabellenBearbeiten', 44, 1),
+    (45, N'Menü Vorgabewerte', 45, 1), (46, N'Auftragsbearbeitung Löschen', 46, 1),
+    (47, N'Regieaufträge Löschen', 47, 1), (48, N'Kalkulation Prüfen', 48, 1),
+    (49, N'KontrollAufmaßErstellen', 49, 1), (50, N'ArbeitszeitenPrüfen', 50, 1),
+    (51, N'ArbeitszeitenAusdrucke', 51, 1), (52, N'ArbeitszeitenErfassen', 52, 1),
+    (53, N'ArbeitszeitenAbschluss', 53, 1), (54, N'Mareon Webserver Schnittstelle', 54, 1),
+    (55, N'EVROVANPocket', 55, 1), (56, N'Notebook', 56, 1), (57, N'FormularGestaltung', 57, 1),
+    (58, N'Profit Info Zentrum', 58, 1), (59, N'ELO Archivierung', 59, 1), (60, N'Zeiterfassung Neu', 60, 1),
+    (61, N'Adreß Kundendatei bearbeiten', 61, 1), (62, N'RechnungBearbeitungssperreAufheben', 62, 1),
+    (63, N'Mahnwesen', 63, 1), (64, N'FIBU', 64, 1), (65, N'ABAonline', 65, 1), (66, N'Schnittstellen', 66, 1),
+    (67, N'TomTom', 67, 1), (68, N'TomTomFahrzeuge', 68, 1), (69, N'AdressenStapelButton', 69, 1),
+    (70, N'Dashboard', 70, 1), (71, N'KIS', 71, 1), (72, N'TerminplanerTermineVerändern', 72, 1),
+    (73, N'AdressenOutlookExport', 73, 1), (74, N'AbfrageWizard', 74, 1), (75, N'Docbox', 75, 1),
+    (76, N'ZUGFeRD', 76, 1), (80, N'Kreditoren ZahlungGesperrt Setzen', 80, 1),
+    (81, N'Kreditoren ZahlungGesperrt Entfernen', 81, 1), (82, N'Werkzeugverwaltung', 82, 1),
+    (83, N'ChefKnopf', 83, 1), (84, N'MobZEGeraete', 84, 1), (85, N'MobZEAdmintool', 85, 1),
+    (95, N'Artikel Bearbeiten', 95, 1), (96, N'Kundendienst Bearbeiten', 96, 1), (97, N'RechnungLöschen', 97, 1)
+GO
 -- Number ranges per client (Nummernkreise, 049); the last number given of each kind.
 CREATE TABLE Nummernkreise (
     [Mandant] int NOT NULL PRIMARY KEY,
@@ -5786,6 +5826,16 @@ GO
 -- capitals, VORGANG for the small orders) of client @Kasse; NummernKreise_NummerChecken tells
 -- whether a number is already an order's number, invoice, order or offer number (other than
 -- those of order @VorgangsNummer).
+-- issue 22: the kinds named after their tables (Nummernkreise.Beleg.Table_*) keep their last number in a column each.
+ALTER TABLE Nummernkreise ADD [Table_KassenVerw_Kassenbuch] nvarchar(20) NULL,
+    [Table_KassenVerw_Kassenbuch_Splits] nvarchar(20) NULL, [Table_KassenVerw_Kassenschnitt] nvarchar(20) NULL,
+    [Table_DebiVerw_Rechnungen] nvarchar(20) NULL, [Table_DebiVerw_Mahnlauf] nvarchar(20) NULL,
+    [Table_DebiVerw_Abbuchung] nvarchar(20) NULL, [Table_KrediVerw_Rechnungen] nvarchar(20) NULL,
+    [Table_KrediVerw_Buchungen] nvarchar(20) NULL, [Table_KrediVerw_Mahnlauf] nvarchar(20) NULL,
+    [Table_KrediVerw_Abbuchung] nvarchar(20) NULL, [Table_BankVerw_Buchungen] nvarchar(20) NULL,
+    [Table_BankVerw_Buchungen_Splits] nvarchar(20) NULL, [Table_BankVerw_Abbuchungen] nvarchar(20) NULL,
+    [Table_base_Massnahmen] nvarchar(20) NULL, [Table_base_MassnahmenVorlagen] nvarchar(20) NULL
+GO
 CREATE PROCEDURE [dbo].[NummernKreise_NeueNummerHolen] @Art nvarchar(50), @Kasse int
 AS
 BEGIN
@@ -5796,7 +5846,22 @@ BEGIN
         WHEN 'GUTSCHRIFT' THEN GutschriftsNummer WHEN 'ARBEITSAUFTRAG' THEN ArbeitsAuftragsNummer WHEN 'ONLINE' THEN OnlineNummer
         WHEN 'WARTUNGSAUFTRAG' THEN WartungsAuftragsNummer WHEN 'KASSENGUTSCHRIFT' THEN KassenGutschriftNummer
         WHEN 'BESTELLUNG' THEN BestellVorgangsNummer WHEN 'PREISSPIEGEL' THEN PreisSpiegelNummer WHEN 'KASSENBELEG' THEN KassenBeleg
-        WHEN 'PROJEKTAUFTRAG' THEN ProjektauftragsNummer WHEN 'KREDITORENBELEG' THEN KreditorenBelegNummer END
+        WHEN 'PROJEKTAUFTRAG' THEN ProjektauftragsNummer WHEN 'KREDITORENBELEG' THEN KreditorenBelegNummer
+        WHEN 'TABLE_KASSENVERW_KASSENBUCH' THEN Table_KassenVerw_Kassenbuch
+        WHEN 'TABLE_KASSENVERW_KASSENBUCH_SPLITS' THEN Table_KassenVerw_Kassenbuch_Splits
+        WHEN 'TABLE_KASSENVERW_KASSENSCHNITT' THEN Table_KassenVerw_Kassenschnitt
+        WHEN 'TABLE_DEBIVERW_RECHNUNGEN' THEN Table_DebiVerw_Rechnungen
+        WHEN 'TABLE_DEBIVERW_MAHNLAUF' THEN Table_DebiVerw_Mahnlauf
+        WHEN 'TABLE_DEBIVERW_ABBUCHUNG' THEN Table_DebiVerw_Abbuchung
+        WHEN 'TABLE_KREDIVERW_RECHNUNGEN' THEN Table_KrediVerw_Rechnungen
+        WHEN 'TABLE_KREDIVERW_BUCHUNGEN' THEN Table_KrediVerw_Buchungen
+        WHEN 'TABLE_KREDIVERW_MAHNLAUF' THEN Table_KrediVerw_Mahnlauf
+        WHEN 'TABLE_KREDIVERW_ABBUCHUNG' THEN Table_KrediVerw_Abbuchung
+        WHEN 'TABLE_BANKVERW_BUCHUNGEN' THEN Table_BankVerw_Buchungen
+        WHEN 'TABLE_BANKVERW_BUCHUNGEN_SPLITS' THEN Table_BankVerw_Buchungen_Splits
+        WHEN 'TABLE_BANKVERW_ABBUCHUNGEN' THEN Table_BankVerw_Abbuchungen
+        WHEN 'TABLE_BASE_MASSNAHMEN' THEN Table_base_Massnahmen
+        WHEN 'TABLE_BASE_MASSNAHMENVORLAGEN' THEN Table_base_MassnahmenVorlagen END
     FROM Nummernkreise WHERE Mandant = @Kasse
     SELECT CAST(CAST(ISNULL(@Letzte, '0') AS int) + 1 AS nvarchar(20)) AS NeueNummer, '0' AS Fehler
 END

@@ -25,7 +25,7 @@ Public Class FormsCoreApp
 
     Public Shared Function IsDebug() As Boolean
         ' Read from the registry on every call, passing False as the default.
-        Return Registry.RegistryBool.GetSetting(Registry.RegistrySection.Global, "EntwicklungsPC_IsDebug", False)
+        Return Registry.RegistryBool.GetSetting(Registry.RegistrySection.EXEFiles, "EntwicklungsPC_IsDebug", False)
     End Function
 
     Public Shared Property MdiParent() As System.Windows.Forms.Form

@@ -128,6 +128,8 @@ Public Class ExcelCon
                                     UtilDatentyp.TypDecimal
                                     Dim c = xCell.Cells(iRow, ColumnIdx + 1)
                                     c.NumberFormat = FeldFormat.FormatString
+                                    ' Excel keeps a date as its day number, which the NumberFormat shows as a date.
+                                    If FeldFormat.FormatType = UtilDatentyp.TypDate AndAlso IsDate(CellValue) Then CellValue = CDate(CellValue).ToOADate()
                                     CellValue = UtilDouble.NZ(CellValue, 0)
                                 Case Else
                                     CellValue = FeldFormat.GetFormattetText(CellValue)

@@ -331,6 +331,14 @@ Public Class Nummernkreise
 
                     Update.AddFeldWithValue("KreditorenBelegNummer", UtilString.NZ(NeueBelegNummer)) ' 19976
 
+                Case Beleg.Table_KassenVerw_Kassenbuch, Beleg.Table_KassenVerw_Kassenbuch_Splits, Beleg.Table_KassenVerw_Kassenschnitt,
+                     Beleg.Table_DebiVerw_Rechnungen, Beleg.Table_DebiVerw_Mahnlauf, Beleg.Table_DebiVerw_Abbuchung,
+                     Beleg.Table_KrediVerw_Rechnungen, Beleg.Table_KrediVerw_Buchungen, Beleg.Table_KrediVerw_Mahnlauf, Beleg.Table_KrediVerw_Abbuchung,
+                     Beleg.Table_BankVerw_Buchungen, Beleg.Table_BankVerw_Buchungen_Splits, Beleg.Table_BankVerw_Abbuchungen,
+                     Beleg.Table_base_Massnahmen, Beleg.Table_base_MassnahmenVorlagen
+                    ' The kinds named after their tables keep their last number in the column of that name.
+                    Update.AddFeldWithValue(System.Enum.GetName(GetType(Beleg), BelegArt), UtilString.NZ(NeueBelegNummer))
+
                 Case Else
 
                     MsgBox("Fehler beim Schreiben der Nummernkreise - Belegart nicht definiert")

@@ -122,7 +122,7 @@ Public Class frmEinstellungen
 
     Private Sub chkEntwicklungsPC_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkEntwicklungsPC.CheckedChanged
 
-        RegistryBool.SaveSetting(RegistrySection.Allgemein, "EntwicklungsPC_IsDebug", chkEntwicklungsPC.Checked)
+        RegistryBool.SaveSetting(RegistrySection.EXEFiles, "EntwicklungsPC_IsDebug", chkEntwicklungsPC.Checked)
 
     End Sub
 End Class

@@ -71,6 +71,9 @@ Public Class EvrovanWCFCommunication
                 _Host = New ServiceHost(_ServiceType, CurrentUri)
                 _Host.AddServiceEndpoint(GetType(TServiceContract), GetBinding(), _ServiceName)
                 _Host.Open()
+                ' Mono's net.tcp listener leaves a transaction of its own as Transaction.Current on the
+                ' opening thread; the connections opened later on it would enlist in that transaction.
+                System.Transactions.Transaction.Current = Nothing
                 ' The port is written only after Open succeeds, so a host that failed to start is
                 ' never advertised to clients.
                 SetEvrovanComServerPort(_ServiceName, Port)

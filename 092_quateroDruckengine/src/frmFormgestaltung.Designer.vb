@@ -136,7 +136,7 @@ Partial Class frmFormgestaltung
         Me.EvrovanSplitContainer1.SplitterDistance = 288
         Me.EvrovanSplitContainer1.EvrovanSCFixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.EvrovanSplitContainer1.EvrovanSCPanel2MinSize = 25
-        Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = Nothing
+        Me.EvrovanSplitContainer1.EvrovanSCSplitterRegistryKey = "frmFormgestaltung_Splitter"
         Me.EvrovanSplitContainer1.EvrovanSCSplitterSaveOption = Quatero.Controls.EvrovanSplitContainerSaveOption.SaveSplitterWidht
         Me.EvrovanSplitContainer1.TabIndex = 1
         '

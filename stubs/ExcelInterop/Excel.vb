@@ -1,6 +1,6 @@
 ' STAND-IN: MS Excel's application object (Excel can't be had here), with only the members the
 ' code calls. A workbook is a grid of cell values: SaveAs writes it as a CSV file (";"-separated,
-' the German Excel default), Workbooks.Open reads one back, and making the application visible
+' the German Excel default; each cell as it shows), Workbooks.Open reads one back, and making the application visible
 ' saves each unsaved workbook under %TEMP%\Excel\ so that the user can open what was exported.
 ' CreateObject("Excel.Application") finds it by its ProgId under Mono.
 Imports System.IO
@@ -136,9 +136,7 @@ Namespace Global.Microsoft.Office.Interop.Excel
                 For r As Integer = 1 To rows
                     Dim cells As New List(Of String)
                     For c As Integer = 1 To cols
-                        Dim v As Object = Nothing
-                        Sheet.Values.TryGetValue(Tuple.Create(r, c), v)
-                        Dim s As String = If(v Is Nothing, "", Convert.ToString(v))
+                        Dim s As String = New Range(Sheet, r, c).Text
                         If s.IndexOfAny({";"c, """"c, ControlChars.Cr, ControlChars.Lf}) >= 0 Then s = """" & s.Replace("""", """""") & """"
                         cells.Add(s)
                     Next
@@ -231,10 +229,16 @@ Namespace Global.Microsoft.Office.Interop.Excel
             End Set
         End Property
 
-        ''' <summary>The value as text, as the cell shows it.</summary>
+        ''' <summary>
+        ''' The value as text, as the cell shows it: a number in its NumberFormat; a format with day or
+        ''' year shows the number as the date of that day number (Excel's m is the month there).
+        ''' </summary>
         Public ReadOnly Property Text As String
             Get
-                Return Convert.ToString(Value)
+                Dim v As Object = Value, f As String = CStr(NumberFormat)
+                If f = "" OrElse f = "General" OrElse f = "@" OrElse v Is Nothing OrElse TypeOf v Is String OrElse Not IsNumeric(v) Then Return Convert.ToString(v)
+                If f.IndexOfAny("dDyY".ToCharArray()) >= 0 Then Return Date.FromOADate(CDbl(v)).ToString(If(f.IndexOfAny("hH".ToCharArray()) < 0, f.Replace("m"c, "M"c), f))
+                Return CDbl(v).ToString(f)
             End Get
         End Property
 

@@ -28,4 +28,22 @@ Public Class ExcelConTests
         File.Delete(datei)
     End Sub
 
+    <Fact>
+    Public Sub ADateColumnKeepsItsDateInItsFormat()
+        Dim dt As New DataTable
+        dt.Columns.Add("AnlageDatum", GetType(Date))
+        dt.Rows.Add(#12/15/2026#)
+
+        Dim xl As New ExcelCon
+        Assert.True(xl.CheckExcel())
+        Dim datei = Path.GetTempFileName()
+        xl.NewWorkbook(datei)
+        xl.FeldFormatColl = New ExcelConFeldFormatCollection From {New ExcelConFeldFormat("AnlageDatum", "dd.MM.yyyy", UtilDatentyp.TypDate)}
+        xl.Export(dt)
+        xl.ExcelApp.ActiveWorkbook.SaveAs(datei)
+
+        Assert.Equal({"AnlageDatum", "15.12.2026"}, File.ReadAllLines(datei))
+        File.Delete(datei)
+    End Sub
+
 End Class

@@ -121,6 +121,9 @@ Public Class ProgrammTests
         Assert.Equal({"DatenbankStandort", "SQLQueryAusführen", "frmProgLogVorschau"}, Kinder())
         Dim offen = Application.OpenForms.Cast(Of Form)().Select(Function(f) f.GetType().Name).ToList()
         Assert.Equal(3, offen.Where(Function(n) n = "VorgabeMainForm").Count())
+        ' The user and access-right items open the settings window on their pages.
+        Dim Seiten = Application.OpenForms.OfType(Of Quatero.Basis.Vorgaben.VorgabeMainForm)().SelectMany(Function(f) f.Controls.Find("panelFormHolder", True).Single().Controls.Cast(Of Control)())
+        Assert.Equal({"frmBenutzerVerw", "frmZugriffRecht"}, Seiten.Select(Function(c) c.GetType().Name).Where(Function(n) n.StartsWith("frm")).OrderBy(Function(n) n))
         Assert.Contains("frmRegistrierung", offen)
 
         ' Log off: the login is closed unanswered, so is the hint that asks for it again; the menus
@@ -128,13 +131,23 @@ Public Class ProgrammTests
         Assert.Equal({"frmAnmeldung: Anmeldung", "EvrovanMsgBox: Hinweis"}, Boxen(Sub() Menue("btnAbmelden")))
         Assert.Contains("Hauptmenü", Kinder())
         Assert.Equal("Adressen", Haupt.Controls.OfType(Of ToolStrip)().SelectMany(Function(t) Punkte(t.Items)).Single(Function(i) i.Name = "ToolStripButton32").Text)
-        ' The form designer opens as a dialog, its tree's images named; it is disposed here, as its
-        ' splitter's warnings (the designer gave it no registry key) need a window thread.
+    End Sub
+
+    <Fact>
+    Public Sub FormularassistentZeigtDieFormulartypenBeiLaufendemDienst()
+        ' The main menu's Load starts the program's service, as after the login.
+        Dim Menü As New Hauptmenü(Aufrufe)
+        Menü.Show()
+        quatero.Druckengine.clsCreateFormulartyp.CreateFormulartyp_TabellenPruefen(1608, "Auftrag.Listenausdrucke", 1, "Offene Posten", "Auftrag_1.lst")
+        quatero.Druckengine.clsCreateFormulartyp.CreateFormulartyp_TabellenPruefen(1609, "Auftrag.Detaillisten", 1, "Aufmass", "Auftrag_D1.lst")
         Dim Dialoge As New List(Of Form)
         Assert.Equal({"frmFormgestaltung: quatero - Druckausgabe Einstellungen"}, Boxen(Sub() Menue("mItem_Formularassistent"), Dialoge))
         Dim Baum = CType(Dialoge.Single().Controls.Find("AuswahlTree", True).Single(), TreeView)
         Assert.Equal("Exportieren", Baum.ImageList.Images.Keys(16))
-        Boxen(Sub() Dialoge.Single().Dispose())
+        Assert.Equal({"Auftrag"}, Baum.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
+        Assert.Equal({"Listenausdrucke", "Detaillisten"}, Baum.Nodes(0).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
+        Dialoge.Single().Dispose()
+        Menü.Close()
     End Sub
 
     <Fact>

@@ -71,4 +71,17 @@ Public Class StartTests
             form.Close()
         End Try
     End Sub
+    <Fact>
+    Public Sub DerSchalterEntwicklungsPC_GiltFuerDieBasis()
+        Dim form = Hauptform(GetType(Quatero.Test.TestClient.frmEinstellungen).Assembly)
+        Try
+            Dim schalter = DirectCast(form.Controls.Find("chkEntwicklungsPC", True).Single(), CheckBox)
+            For Each wert In {Not schalter.Checked, schalter.Checked}
+                schalter.Checked = wert
+                Assert.Equal(wert, Quatero.Basis.App.IsDebug())
+            Next
+        Finally
+            form.Close()
+        End Try
+    End Sub
 End Class
