@@ -38,6 +38,24 @@ Public Class EvrovanComboBox
         SetDataSource(Tabelle, Spalte, Spalte)
     End Sub
 
+    ''' <summary>
+    ''' Selects the entry with this value. As a bound table finds it on Windows, the value is
+    ''' compared in the column's type: 1 selects the entry whose value is the text "1" (Mono's list
+    ''' compares the objects themselves and would select none).
+    ''' </summary>
+    Public Shadows Property SelectedValue As Object
+        Get
+            Return MyBase.SelectedValue
+        End Get
+        Set(ByVal value As Object)
+            MyBase.SelectedValue = value
+            If SelectedIndex >= 0 OrElse value Is Nothing Then Return
+            For i As Integer = 0 To Items.Count - 1
+                If Convert.ToString(FilterItemOnProperty(Items(i), ValueMember)) = Convert.ToString(value) Then SelectedIndex = i : Return
+            Next
+        End Set
+    End Property
+
     Private Sub SetDataSource(ByVal Tabelle As DataTable, ByVal Anzeige As String, ByVal Wert As String)
         BeginUpdate()
         Try
