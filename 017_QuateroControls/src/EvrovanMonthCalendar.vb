@@ -68,6 +68,16 @@ Public Class EvrovanMonthCalendar
         End Set
     End Property
 
+    ''' <summary>
+    ''' Selects the days from date1 to date2. As on Windows, an unchanged selection raises no
+    ''' DateChanged: Mono's calendar raises it on every call, so a callback that sets the selection
+    ''' again would reload without end.
+    ''' </summary>
+    Public Shadows Sub SetSelectionRange(ByVal date1 As Date, ByVal date2 As Date)
+        If date1.Date = SelectionStart.Date AndAlso date2.Date = SelectionEnd.Date Then Return
+        MyBase.SetSelectionRange(date1, date2)
+    End Sub
+
     Private Sub Methode(ByVal sender As System.Object, _
   ByVal e As System.Windows.Forms.DateRangeEventArgs)
         ' Runs the callback at most once per reset. If several events queue before the first runs,

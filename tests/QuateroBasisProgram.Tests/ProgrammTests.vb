@@ -151,6 +151,41 @@ Public Class ProgrammTests
     End Sub
 
     <Fact>
+    Public Sub TerminplanerZeigtWocheUndMonatUndLoeschtBeiLaufendemDienst()
+        Dim Menü As New Hauptmenü(Aufrufe)
+        Menü.Show()
+        Quatero.Basis.Datenbank.SqlConnect.RunSql("INSERT INTO Adressen (Nummer, Gruppe, SuchName, Name1) VALUES (37, 4, 'Beck', 'Beck')")
+        Quatero.Terminplaner.tpConnect.MonteurAnpassen(37, True)
+        Dim RessId = Quatero.Terminplaner.tpConnect.GetRessIdToAngestelltenNr(37)
+        For Each Anfang In {#3/25/2026 2:00:00 PM#, #3/26/2026 9:00:00 AM#}
+            Dim Tm As New Quatero.Terminplaner.tpTermin With {.Anfang = Anfang, .Ende = Anfang.AddHours(2), .Dauer = 2, .RessourceId = RessId, .ProjektId = 1, .Beschreibung = "Kessel", .KdNr = 0}
+            Tm.LfdNr = Tm.NeueLfdNr
+            Assert.True(Tm.TerminAnlegen(Nothing, {Quatero.Terminplaner.tpObjekt.GetObjekt(RessId)}, Nothing))
+        Next
+        Dim Planer = Quatero.Terminplaner.tpMain.Create()
+        Aufrufe.FormularÖffnen(Planer, Knopf("Terminplaner", neuesFenster:=True))
+        Planer.ShowWeek(#3/23/2026#)
+        Assert.Equal(2, Planer.GetKalender().Termine.Count)
+        Planer.LadeMonatsansicht()
+        Assert.Equal(2, Planer.GetKalender().Termine.Count)
+        Planer.ShowWeek(#3/23/2026#)
+        Dim Woche = Planer.GetKalender()
+        Woche.TerminAuswählen(Woche.Termine(0))
+        Using Ja As New System.Windows.Forms.Timer With {.Interval = 50}   ' answers the question "Löschen"
+            AddHandler Ja.Tick, Sub()
+                                    For Each Frage In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                        CType(Frage.Controls.Find("btnJa", True).Single(), Button).PerformClick()
+                                    Next
+                                End Sub
+            Ja.Start()
+            Planer.TerminLöschen()
+        End Using
+        Assert.Equal(1, Planer.GetKalender().Termine.Count)
+        Planer.Close()
+        Menü.Close()
+    End Sub
+
+    <Fact>
     Public Sub MenuepunkteOhneIhrProgrammMeldenDieFehlendeDatei()
         For Each name In {"mItem_Fernwartung", "mItem_TabellenBearbeiten", "btnHilfe"}
             Assert.Equal(1, Boxen(Sub() Menue(name)).Count)
