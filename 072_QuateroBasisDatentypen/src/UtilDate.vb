@@ -176,8 +176,7 @@ Public Class UtilDate
     ''' <summary>
     ''' Zeitraum zu einem Auswahltext (Beschreibungen von DatumEingrenzungAuswahl), von 00:00:00
     ''' des ersten bis 23:59:59 des letzten Tages; "Eingrenzung" (frei, ohne Vorgabe) ergibt einen
-    ''' Zeitraum ohne Datum, leerer Text den heutigen Tag (wie ctlEingrenzDatumVonBis ihn dann zeigt),
-    ''' unbekannter Text Nothing.
+    ''' Zeitraum ohne Datum, leerer oder unbekannter Text Nothing.
     ''' </summary>
     Public Shared Function GetEingrenzung(ByVal Auswahl As String) As DateRange
         Dim heute As DateTime = Date.Today
@@ -189,7 +188,7 @@ Public Class UtilDate
         Select Case If(Auswahl, "").Trim()
             Case "Eingrenzung" : Return New DateRange(Nothing, Nothing)
             Case "Bis Heute" : von = #1/1/1900# : bis = heute
-            Case "Heute", "" : von = heute : bis = heute
+            Case "Heute" : von = heute : bis = heute
             Case "Morgen" : von = heute.AddDays(1) : bis = von
             Case "Übermorgen" : von = heute.AddDays(2) : bis = von
             Case "Aktuelle Woche" : von = woche : bis = woche.AddDays(6)

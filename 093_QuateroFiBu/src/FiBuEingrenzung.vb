@@ -599,11 +599,13 @@ Public Class FiBuEingrenzung
             fiBuExportFilter.BisUST = UtilDouble.NZ(cmbUSTBis.Text, 999)
         End If
 
-        ' The booking date range is always applied, with no emptiness check, and comes entirely
-        ' from ctlEingBuchDatum.
+        ' The booking date range comes entirely from ctlEingBuchDatum; without a chosen period
+        ' (Nothing) the filter keeps its widest bounds.
         Dim eingrenzDatum As DateRange = ctlEingBuchDatum.GetEingrenzung()
-        fiBuExportFilter.VonBuchDatum = eingrenzDatum.Von
-        fiBuExportFilter.BisBuchDatum = eingrenzDatum.Bis
+        If eingrenzDatum IsNot Nothing Then
+            fiBuExportFilter.VonBuchDatum = eingrenzDatum.Von
+            fiBuExportFilter.BisBuchDatum = eingrenzDatum.Bis
+        End If
 
         Return fiBuExportFilter
     End Function
