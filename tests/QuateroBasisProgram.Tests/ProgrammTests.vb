@@ -121,6 +121,9 @@ Public Class ProgrammTests
         Assert.Equal({"DatenbankStandort", "SQLQueryAusführen", "frmProgLogVorschau"}, Kinder())
         Dim offen = Application.OpenForms.Cast(Of Form)().Select(Function(f) f.GetType().Name).ToList()
         Assert.Equal(3, offen.Where(Function(n) n = "VorgabeMainForm").Count())
+        ' The user and access-right items open the settings window on their pages.
+        Dim Seiten = Application.OpenForms.OfType(Of Quatero.Basis.Vorgaben.VorgabeMainForm)().SelectMany(Function(f) f.Controls.Find("panelFormHolder", True).Single().Controls.Cast(Of Control)())
+        Assert.Equal({"frmBenutzerVerw", "frmZugriffRecht"}, Seiten.Select(Function(c) c.GetType().Name).Where(Function(n) n.StartsWith("frm")).OrderBy(Function(n) n))
         Assert.Contains("frmRegistrierung", offen)
 
         ' Log off: the login is closed unanswered, so is the hint that asks for it again; the menus
@@ -128,13 +131,58 @@ Public Class ProgrammTests
         Assert.Equal({"frmAnmeldung: Anmeldung", "EvrovanMsgBox: Hinweis"}, Boxen(Sub() Menue("btnAbmelden")))
         Assert.Contains("Hauptmenü", Kinder())
         Assert.Equal("Adressen", Haupt.Controls.OfType(Of ToolStrip)().SelectMany(Function(t) Punkte(t.Items)).Single(Function(i) i.Name = "ToolStripButton32").Text)
-        ' The form designer opens as a dialog, its tree's images named; it is disposed here, as its
-        ' splitter's warnings (the designer gave it no registry key) need a window thread.
+    End Sub
+
+    <Fact>
+    Public Sub FormularassistentZeigtDieFormulartypenBeiLaufendemDienst()
+        ' The main menu's Load starts the program's service, as after the login.
+        Dim Menü As New Hauptmenü(Aufrufe)
+        Menü.Show()
+        quatero.Druckengine.clsCreateFormulartyp.CreateFormulartyp_TabellenPruefen(1608, "Auftrag.Listenausdrucke", 1, "Offene Posten", "Auftrag_1.lst")
+        quatero.Druckengine.clsCreateFormulartyp.CreateFormulartyp_TabellenPruefen(1609, "Auftrag.Detaillisten", 1, "Aufmass", "Auftrag_D1.lst")
         Dim Dialoge As New List(Of Form)
         Assert.Equal({"frmFormgestaltung: quatero - Druckausgabe Einstellungen"}, Boxen(Sub() Menue("mItem_Formularassistent"), Dialoge))
         Dim Baum = CType(Dialoge.Single().Controls.Find("AuswahlTree", True).Single(), TreeView)
         Assert.Equal("Exportieren", Baum.ImageList.Images.Keys(16))
-        Boxen(Sub() Dialoge.Single().Dispose())
+        Assert.Equal({"Auftrag"}, Baum.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
+        Assert.Equal({"Listenausdrucke", "Detaillisten"}, Baum.Nodes(0).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
+        Dialoge.Single().Dispose()
+        Menü.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TerminplanerZeigtWocheUndMonatUndLoeschtBeiLaufendemDienst()
+        Dim Menü As New Hauptmenü(Aufrufe)
+        Menü.Show()
+        Quatero.Basis.Datenbank.SqlConnect.RunSql("INSERT INTO Adressen (Nummer, Gruppe, SuchName, Name1) VALUES (37, 4, 'Beck', 'Beck')")
+        Quatero.Terminplaner.tpConnect.MonteurAnpassen(37, True)
+        Dim RessId = Quatero.Terminplaner.tpConnect.GetRessIdToAngestelltenNr(37)
+        For Each Anfang In {#3/25/2026 2:00:00 PM#, #3/26/2026 9:00:00 AM#}
+            Dim Tm As New Quatero.Terminplaner.tpTermin With {.Anfang = Anfang, .Ende = Anfang.AddHours(2), .Dauer = 2, .RessourceId = RessId, .ProjektId = 1, .Beschreibung = "Kessel", .KdNr = 0}
+            Tm.LfdNr = Tm.NeueLfdNr
+            Assert.True(Tm.TerminAnlegen(Nothing, {Quatero.Terminplaner.tpObjekt.GetObjekt(RessId)}, Nothing))
+        Next
+        Dim Planer = Quatero.Terminplaner.tpMain.Create()
+        Aufrufe.FormularÖffnen(Planer, Knopf("Terminplaner", neuesFenster:=True))
+        Planer.ShowWeek(#3/23/2026#)
+        Assert.Equal(2, Planer.GetKalender().Termine.Count)
+        Planer.LadeMonatsansicht()
+        Assert.Equal(2, Planer.GetKalender().Termine.Count)
+        Planer.ShowWeek(#3/23/2026#)
+        Dim Woche = Planer.GetKalender()
+        Woche.TerminAuswählen(Woche.Termine(0))
+        Using Ja As New System.Windows.Forms.Timer With {.Interval = 50}   ' answers the question "Löschen"
+            AddHandler Ja.Tick, Sub()
+                                    For Each Frage In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                        CType(Frage.Controls.Find("btnJa", True).Single(), Button).PerformClick()
+                                    Next
+                                End Sub
+            Ja.Start()
+            Planer.TerminLöschen()
+        End Using
+        Assert.Equal(1, Planer.GetKalender().Termine.Count)
+        Planer.Close()
+        Menü.Close()
     End Sub
 
     <Fact>
