@@ -11004,27 +11004,6 @@ CREATE TABLE pm_TerminBestätigungsVorlagen (
     [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY, [Bezeichnung] nvarchar(255) NULL, [WordVorlage] nvarchar(255) NULL)
 GO
 
--- The rights of the rights window (049 frmZugriffRecht): one row per right of ZugriffRecht.ZurgriffsRechtTyp,
--- described by its name.
-CREATE TABLE ZugriffsRechteBeschreibung (
-    [ID] int NOT NULL PRIMARY KEY, [Beschreibung] nvarchar(255) NULL, [Hilfetext] nvarchar(max) NULL, [SortID] int NULL,
-    [Anzeigen] bit NOT NULL DEFAULT (1))
-GO
-INSERT INTO ZugriffsRechteBeschreibung (ID, Beschreibung, SortID) VALUES (1, N'EKPreise ansehen', 1), (2, N'EKPreise bearbeiten', 2), (3, N'VKbearbeiten', 3), (4, N'Artikel öffnen', 4), (5, N'Kasse', 5), (8, N'Administration', 8),
-    (9, N'Zugriffrechte bearbeiten', 9), (10, N'Benutzer bearbeiten', 10), (11, N'Kasse Storno', 11), (12, N'Wärmebedarfsberechnung', 12), (13, N'Heizkörper Auslegung', 13), (14, N'Einrohr Auslegung', 14),
-    (15, N'Flächenauszug Fußbodenheizung', 15), (16, N'Rohrnetzberechnung Zweirohr', 16), (17, N'Brauchwasser Berechnung', 17), (18, N'Abwasser Berechnung', 18), (19, N'Adreß Kundendatei', 19), (20, N'Artikel Leistungstexte', 20),
-    (21, N'DataNorm', 21), (22, N'Zusatzmodul Kundendienst', 22), (23, N'MESS Schnittstelle', 23), (24, N'Rapport Regieaufträge', 24), (25, N'Energieberatung', 25), (26, N'Objektverwaltung Auftragsbearbeitung', 26),
-    (27, N'Planung Projektierung', 27), (28, N'GAEB Verarbeitung', 28), (29, N'Preisspiegel', 29), (30, N'Kalkulation Überschußrechnung', 30), (31, N'Kalkulation Deckungsbeitrag', 31), (32, N'Bestellung Bestellüberwachung', 32),
-    (33, N'Warenlogistik Lagerführung', 33), (34, N'Aufmaßerfassung', 34), (35, N'Objektüberwachung Baustellenfortschreibung', 35), (36, N'Statistik Objektüberwachung', 36), (37, N'Kreditoren', 37), (38, N'Debitoren', 38),
-    (39, N'Kassenbuch Zahlungsverkehr', 39), (40, N'Terminplaner', 40), (41, N'Personal ansehen', 41), (42, N'Barcode Verarbeitung', 42), (43, N'ProgrammeinstellungenÄndern', 43), (44, N'TabellenBearbeiten', 44),
-    (45, N'Menü Vorgabewerte', 45), (46, N'Auftragsbearbeitung Löschen', 46), (47, N'Regieaufträge Löschen', 47), (48, N'Kalkulation Prüfen', 48), (49, N'KontrollAufmaßErstellen', 49), (50, N'ArbeitszeitenPrüfen', 50),
-    (51, N'ArbeitszeitenAusdrucke', 51), (52, N'ArbeitszeitenErfassen', 52), (53, N'ArbeitszeitenAbschluss', 53), (54, N'Mareon Webserver Schnittstelle', 54), (55, N'EVROVANPocket', 55), (56, N'Notebook', 56),
-    (57, N'FormularGestaltung', 57), (58, N'Profit Info Zentrum', 58), (59, N'ELO Archivierung', 59), (60, N'Zeiterfassung Neu', 60), (61, N'Adreß Kundendatei bearbeiten', 61), (62, N'RechnungBearbeitungssperreAufheben', 62),
-    (63, N'Mahnwesen', 63), (64, N'FIBU', 64), (65, N'ABAonline', 65), (66, N'Schnittstellen', 66), (67, N'TomTom', 67), (68, N'TomTomFahrzeuge', 68),
-    (69, N'AdressenStapelButton', 69), (70, N'Dashboard', 70), (71, N'KIS', 71), (72, N'TerminplanerTermineVerändern', 72), (73, N'AdressenOutlookExport', 73), (74, N'AbfrageWizard', 74),
-    (75, N'Docbox', 75), (76, N'ZUGFeRD', 76), (80, N'Kreditoren ZahlungGesperrt Setzen', 80), (81, N'Kreditoren ZahlungGesperrt Entfernen', 81), (82, N'Werkzeugverwaltung', 82), (83, N'ChefKnopf', 83),
-    (84, N'MobZEGeraete', 84), (85, N'MobZEAdmintool', 85), (95, N'Artikel Bearbeiten', 95), (96, N'Kundendienst Bearbeiten', 96), (97, N'RechnungLöschen', 97)
-GO
 -- The post-calculation results per order, status and program instance that the print engine's cost
 -- reports read (092 clsK_DatenProvider, clsAuftragGesamtDaten); what fills them is in no file, so a
 -- report shows no target values.
