@@ -71,6 +71,8 @@ Public Class KrediDruckProvider
         KopfDs.Tables.Add(Kopf)
         Dim DatenDs As New DataSet
         DatenDs.Tables.Add(Daten)
+        ' The list's form type and template, where none stands yet (as 047's lists create theirs).
+        clsCreateFormulartyp.CreateFormulartyp_TabellenPruefen(Typ, Name, Math.Max(DruckVorlage, 1), "1.Vorlage", "Kredi_" & CInt(Typ) & ".LST")
         Dim LLDruck As New clsDruckAllgemein(CInt(IIf(Vorschau, evrovanDruckAusgabeModus.Vorschau, evrovanDruckAusgabeModus.Drucken)),
                                              Quatero.Basis.App.ProgPfad.DatenPfad, Quatero.Basis.App.ProgPfad.LokalerPfad)
         LLDruck.AddDocument(New clsAllgemeinerLLDatenProvider(Typ, DruckVorlage, KopfDs, DatenDs, Name), Name)

@@ -18,7 +18,8 @@ Public Module Functions
         {126, "yyyy-MM-ddTHH:mm:ss.fff"}, {127, "yyyy-MM-ddTHH:mm:ss.fff"}}
     Private ReadOnly DateFormats As String() = {"yyyy-MM-dd HH:mm:ss.fff", "yyyy-MM-dd HH:mm:ss", "yyyy-MM-dd HH:mm", "yyyy-MM-dd",
         "yyyyMMdd", "yyyyMMdd HH:mm:ss", "yyyyMMdd HH:mm", "yyyy-MM-ddTHH:mm:ss", "yyyy-MM-ddTHH:mm:ss.fff", "yyyy-MM-dd HH:mm:ss.FFFFFFF",
-        "dd.MM.yyyy", "dd.MM.yyyy HH:mm:ss", "dd.MM.yyyy HH:mm", "d.M.yyyy", "d.M.yyyy H:mm:ss", "dd.MM.yy", "HH:mm:ss", "HH:mm"}
+        "dd.MM.yyyy", "dd.MM.yyyy HH:mm:ss", "dd.MM.yyyy HH:mm", "d.M.yyyy", "d.M.yyyy H:mm:ss", "dd.MM.yy", "HH:mm:ss", "HH:mm",
+        "MMM d yyyy h:mmtt"}
 
     Private Function IsNull(v As Object) As Boolean
         Return v Is Nothing OrElse TypeOf v Is DBNull
@@ -51,7 +52,7 @@ Public Module Functions
         If TypeOf v Is Long OrElse TypeOf v Is Double Then Return #1/1/1900#.AddDays(CDbl(v))
         Dim s = CStr(v).Trim(), d As Date
         If Not IsNull(style) AndAlso Styles.ContainsKey(CInt(style)) AndAlso Date.TryParseExact(s, Styles(CInt(style)), Inv, DateTimeStyles.None, d) Then Return d
-        If Date.TryParseExact(s, DateFormats, Inv, DateTimeStyles.None, d) OrElse Date.TryParse(s, German, DateTimeStyles.None, d) Then Return d
+        If Date.TryParseExact(s, DateFormats, Inv, DateTimeStyles.AllowInnerWhite, d) OrElse Date.TryParse(s, German, DateTimeStyles.None, d) Then Return d
         Return Nothing
     End Function
     Private Function DateOf(v As Object) As Date

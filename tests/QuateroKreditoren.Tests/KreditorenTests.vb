@@ -249,6 +249,55 @@ Public Class KreditorenTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The incoming-invoice list printed from its window on a fresh database: the list's form type
+    ''' is made on first print; the List &amp; Label stand-in writes the rows to the template's text file.
+    ''' </summary>
+    <Fact>
+    Public Sub DieEingangslisteWirdGedruckt()
+        Dim Ordner = IO.Path.Combine(IO.Path.GetTempPath(), "KrediDruck" & Process.GetCurrentProcess().Id) & "/"
+        IO.Directory.CreateDirectory(Ordner & "FORMULAR")
+        IO.File.WriteAllText(Ordner & "FORMULAR/Kredi_6020.LST", "")
+        App.ProgPfad.DatenPfad = Ordner
+        App.ProgPfad.LokalerPfad = Ordner
+        Lieferant(4714, "Dach Dietz")
+        Rechnung("ER-4714-1", 4714, 119)
+        Rechnung("ER-4714-2", 4714, 238)
+        Dim verw As KrediVerw = KrediVerw.Create()
+        verw.Show()
+        ' The engine asks for the copies before it prints: its dialog's "Drucken"; a message box
+        ' (the print failed) is closed and fails the test.
+        Dim Meldung As Boolean = False
+        Dim Bestaetigen As New Timer With {.Interval = 100}
+        AddHandler Bestaetigen.Tick, Sub()
+                                         For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) Not TypeOf x Is KrediVerwDruckEingangsliste AndAlso x IsNot verw).ToList()
+                                             If f.GetType().Name = "MessageBoxForm" Then Meldung = True : f.Close()
+                                             For Each b In f.Controls.OfType(Of Button)().Where(Function(k) k.Text = "Drucken").ToList()
+                                                 b.PerformClick()
+                                             Next
+                                         Next
+                                     End Sub
+        Try
+            verw.LoadAnsicht(KrediVerwAnsicht.ListenDrucken)
+            Feld(Of TabControl)(verw, "tabCtl").SelectedTab = Feld(Of TabPage)(verw, "TabDetailAuswahl")
+            Bestaetigen.Start()
+            Feld(Of Button)(verw, "btnDrucken").PerformClick()
+            Dim Druck = Ordner & "Kredi_6020.txt", Bis = Date.Now.AddSeconds(60)
+            While Not IO.File.Exists(Druck) AndAlso Not Meldung AndAlso Date.Now < Bis
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            End While
+            Assert.False(Meldung)
+            Dim Text = IO.File.ReadAllText(Druck)
+            Assert.Matches("\[Row \d+\][^\[]*RechNr=ER-4714-1", Text)
+            Assert.Matches("\[Row \d+\][^\[]*RechNr=ER-4714-2", Text)
+        Finally
+            Bestaetigen.Stop()
+            verw.Dispose()
+            IO.Directory.Delete(Ordner, True)
+        End Try
+    End Sub
+
 End Class
 
 ''' <summary>One SQL Server stand-in for all test classes.</summary>
