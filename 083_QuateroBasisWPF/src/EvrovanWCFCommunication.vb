@@ -160,6 +160,11 @@ Public Class EvrovanWCFCommunication
                 SetEvrovanComServerPort(_ServiceName, 0)
                 Return False
             Finally
+                ' Mono's CreateChannel leaves a transaction scope of its own as Transaction.Current on
+                ' the calling thread, also when it fails to connect, and the factory's Close completes
+                ' it without ending it: every later connection opened on that thread would fail. It
+                ' is cleared before the Close, as in Start.
+                System.Transactions.Transaction.Current = Nothing
                 CloseConnection()
             End Try
         End Function
@@ -184,6 +189,9 @@ Public Class EvrovanWCFCommunication
                 Return _CurrentFactory.CreateChannel
             Catch ex As Exception
                 MsgBox(String.Format("{0}{1}{2}", ex.Message, vbNewLine, ex.StackTrace), MsgBoxStyle.Critical, "Quatero - EvrovanWCFCommunication")
+            Finally
+                ' Mono's leftover transaction scope of CreateChannel, as in CheckServerAvailable.
+                System.Transactions.Transaction.Current = Nothing
             End Try
             Return Nothing
         End Function

@@ -76,6 +76,9 @@ Public Class InteropStartTests
             t.Start()
             front.OpenAbholfachPflegeByKundenNr("4711")
         End Using
+        ' The stand-in front end answers none of the company's and connection's macros: the tests after
+        ' this one run without it, as without Access.
+        Quatero.Basis.App.AccessApplication = Nothing
         Assert.Contains("Abholfachpflege" & vbTab & "OpenAbholfachPflegeFilteredByKundenAdressNr" & vbTab & "4711", IO.File.ReadAllLines(aufrufe))
     End Sub
 
