@@ -12,8 +12,9 @@ for dll in bin/*.Tests/*.Tests.dll; do
   [ -e "$dll" ] || continue
   out=$(timeout 300 xvfb-run -a mono "$runner" "$dll" -noshadow -parallel none 2>&1); code=$?
   # Mono can crash while xunit unloads the tests' AppDomain (its timer thread aborted in the middle of
-  # a sort becomes an unhandled exception): the assembly then reports no result, so it runs once more.
-  if ! echo "$out" | grep -q 'Total: '; then
+  # a sort becomes an unhandled exception): the assembly then reports no result, so it runs once more;
+  # so does one whose Xvfb display could not be opened (xvfb-run -a racing another run for a display).
+  if ! echo "$out" | grep -q 'Total: ' || echo "$out" | grep -q 'Could not open display'; then
     echo "$out" | grep -vE '^\s*$' | tail -n 30; echo "no result from $dll: running it again"
     out=$(timeout 300 xvfb-run -a mono "$runner" "$dll" -noshadow -parallel none 2>&1); code=$?
   fi
