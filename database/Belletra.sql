@@ -3666,6 +3666,7 @@ IF OBJECT_ID(N'WarGrZuordnung_LiBraS_KNO') IS NULL
 CREATE TABLE [dbo].[WarGrZuordnung_LiBraS_KNO] (
     [ID] INT IDENTITY(1,1) NOT NULL PRIMARY KEY, [WarGr_LiBraS] NVARCHAR(50) NULL, [VonWarGrIndexCD] NVARCHAR(10) NULL, [BisWarGrIndexCD] NVARCHAR(10) NULL,
     [WarGrIndex_Libras] NVARCHAR(10) NULL, [WarGr_KNO] NVARCHAR(50) NULL)
+GO
 -- Issue 25 (H8): what 067's order jobs need.
 -- GetMWSTFaktor (025 ArtikelBestellungen.CopyArtikelBundleInfoToBestVorgang): the VAT rate of a tax key as a
 -- fraction, as GlobalVar.GetMWSTFaktor gives it: 1 full rate, 2 reduced rate (settings MwSt_voll / MwSt_halb,

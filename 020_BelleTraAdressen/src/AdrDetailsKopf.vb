@@ -15,7 +15,8 @@ Partial Public Class AdrDetailsKopf
         m_MainForm = nMainForm
         cmbUnterGruppe.DisplayMember = "Key"
         cmbUnterGruppe.ValueMember = "Value"
-        cmbUnterGruppe.DataSource = [Enum].GetValues(GetType(AdrGruppe)).Cast(Of AdrGruppe).Select(Function(g) New KeyValuePair(Of String, Integer)(g.ToString, CInt(g))).ToList
+        ' Values of the column's type (tinyint, Byte): the combo finds the row's group only by an equal value.
+        cmbUnterGruppe.DataSource = [Enum].GetValues(GetType(AdrGruppe)).Cast(Of AdrGruppe).Where(Function(g) g >= 0).Select(Function(g) New KeyValuePair(Of String, Byte)(g.ToString, CByte(g))).ToList
         txtNummer.DataBindings.Add("Text", m_MainForm.bsAdr, "Nummer", True)
         txtSuchName.DataBindings.Add("Text", m_MainForm.bsAdr, "SuchName", True)
         cmbUnterGruppe.DataBindings.Add("SelectedValue", m_MainForm.bsAdr, "Gruppe", True)

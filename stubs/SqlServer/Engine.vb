@@ -368,9 +368,36 @@ Public Class Engine
                 End While
             End Using
         Else
-            SendQuery(R(s))
+            Dim decls = If(q Is Nothing OrElse q.SelectElements.OfType(Of SelectStarExpression).Any(), Nothing, q.SelectElements.Select(Function(e) DeclOf(TryCast(e, SelectScalarExpression)?.Expression, q)).ToList())
+            SendQuery(R(s), decls)
         End If
     End Sub
+
+    ''' <summary>
+    ''' The type SQL Server gives a select-list expression that SQLite gives none: a CAST/CONVERT's
+    ''' target type, ISNULL's first argument's (a column's declared type); else Nothing.
+    ''' </summary>
+    Private Function DeclOf(e As ScalarExpression, q As QuerySpecification) As String
+        Dim f = TryCast(e, FunctionCall)
+        Select Case True
+            Case TypeOf e Is CastCall : Return TypeText(DirectCast(e, CastCall).DataType)
+            Case TypeOf e Is TryCastCall : Return TypeText(DirectCast(e, TryCastCall).DataType)
+            Case TypeOf e Is ConvertCall : Return TypeText(DirectCast(e, ConvertCall).DataType)
+            Case TypeOf e Is TryConvertCall : Return TypeText(DirectCast(e, TryConvertCall).DataType)
+            Case f Is Nothing OrElse Not f.FunctionName.Value.Equals("ISNULL", StringComparison.OrdinalIgnoreCase) OrElse f.Parameters.Count <> 2 : Return Nothing
+            Case Not TypeOf f.Parameters(0) Is ColumnReferenceExpression : Return DeclOf(f.Parameters(0), q)
+        End Select
+        Dim ids = DirectCast(f.Parameters(0), ColumnReferenceExpression).MultiPartIdentifier.Identifiers
+        Dim c As New Collector
+        If q.FromClause IsNot Nothing Then q.FromClause.Accept(c)
+        For Each t In c.Found.OfType(Of NamedTableReference)
+            Dim name = t.SchemaObject.BaseIdentifier.Value
+            If ids.Count > 1 AndAlso Not {If(t.Alias?.Value, name), name}.Contains(ids(ids.Count - 2).Value, StringComparer.OrdinalIgnoreCase) Then Continue For
+            Dim d = Sqlite("SELECT type FROM pragma_table_info(@t) WHERE name = @c COLLATE NOCASE", "@t", name, "@c", ids.Last().Value)
+            If d IsNot Nothing Then Return CStr(d)
+        Next
+        Return Nothing
+    End Function
 
     Private Sub ExecExecute(spec As ExecuteSpecification)
         Dim sl = TryCast(spec.ExecutableEntity, ExecutableStringList)
@@ -544,10 +571,11 @@ Public Class Engine
     End Sub
 
     ''' <summary>
-    ''' Runs a query and sends its result set: types from the declared column types, else from the
-    ''' values. With NO_BROWSETABLE (the client's KeyInfo) also the base tables and key columns.
+    ''' Runs a query and sends its result set: types from the declared column types (decls: those of
+    ''' the select list's expressions), else from the values. With NO_BROWSETABLE (the client's
+    ''' KeyInfo) also the base tables and key columns.
     ''' </summary>
-    Private Sub SendQuery(sql As String)
+    Private Sub SendQuery(sql As String, Optional decls As List(Of String) = Nothing)
         Dim rows As New List(Of Object())
         Dim cols As New List(Of Column)
         Dim schema As DataTable = Nothing
@@ -565,6 +593,7 @@ Public Class Engine
                                 decl = rd.GetDataTypeName(i)
                             Catch ex As Exception
                             End Try
+                            If decls IsNot Nothing AndAlso decls(i) IsNot Nothing Then decl = decls(i)
                             Dim n = rd.GetName(i), k = i
                             cols.Add(New Column(If(n.StartsWith("__noname"), "", n), Functions.ColumnKind(decl, rows.Select(Function(r) r(k)))) With {
                                      .Identity = schema IsNot Nothing AndAlso Equals(schema.Rows(i)("IsAutoIncrement"), True)})

@@ -68,6 +68,8 @@ Public Module Functions
                 Return If(d.Contains("max") OrElse d.Contains("text"), Kind.NVarCharMax, Kind.NVarChar)
             Case d = "uniqueidentifier" : Return Kind.Guid
             Case d = "bigint" : Return Kind.Int8
+            Case d = "tinyint" : Return Kind.Int1
+            Case d = "smallint" : Return Kind.Int2
             Case d.Contains("int") : Return Kind.Int4
             Case d = "bit" : Return Kind.Bit
             Case d.Contains("money") : Return Kind.Money
@@ -121,6 +123,8 @@ Public Module Functions
     Public Function ForClient(v As Object, k As Kind) As Object
         If IsNull(v) Then Return Nothing
         Select Case k
+            Case Kind.Int1 : Return CByte(Lng(v))
+            Case Kind.Int2 : Return CShort(Lng(v))
             Case Kind.Int4 : Return CInt(Lng(v))
             Case Kind.Int8 : Return Lng(v)
             Case Kind.Bit : Return If(TypeOf v Is String AndAlso Not IsNumeric(v), CBool(v), Num(v) <> 0)
@@ -142,7 +146,7 @@ Public Module Functions
         Try
             Dim d = decl.ToLowerInvariant()
             Select Case KindOf(decl)
-                Case Kind.Int4, Kind.Int8 : Return If(TypeOf v Is String AndAlso ToDate(v) IsNot Nothing AndAlso Not IsNumeric(v), CLng((DateOf(v) - #1/1/1900#).TotalDays), Lng(v))
+                Case Kind.Int1, Kind.Int2, Kind.Int4, Kind.Int8 : Return If(TypeOf v Is String AndAlso ToDate(v) IsNot Nothing AndAlso Not IsNumeric(v), CLng((DateOf(v) - #1/1/1900#).TotalDays), Lng(v))
                 Case Kind.Bit : Return If(TypeOf v Is String AndAlso Not IsNumeric(v), If(CBool(v), 1L, 0L), If(Num(v) <> 0, 1L, 0L))
                 Case Kind.Float : Return Num(v)
                 Case Kind.Money, Kind.Decimal : Return Math.Round(Num(v), ScaleOf(decl))

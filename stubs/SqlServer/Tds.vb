@@ -7,6 +7,8 @@ Imports System.Text
 
 ''' <summary>Column or parameter type as it goes over the wire.</summary>
 Public Enum Kind
+    Int1
+    Int2
     Int4
     Int8
     Bit
@@ -87,6 +89,8 @@ Public Class TokenWriter
 
     Sub TypeInfo(c As Column)
         Select Case c.Kind
+            Case Kind.Int1 : W.Write(New Byte() {&H26, 1})
+            Case Kind.Int2 : W.Write(New Byte() {&H26, 2})
             Case Kind.Int4 : W.Write(New Byte() {&H26, 4})
             Case Kind.Int8 : W.Write(New Byte() {&H26, 8})
             Case Kind.Bit : W.Write(New Byte() {&H68, 1})
@@ -113,6 +117,8 @@ Public Class TokenWriter
             Return
         End If
         Select Case c.Kind
+            Case Kind.Int1 : W.Write(CByte(1)) : W.Write(CByte(v))
+            Case Kind.Int2 : W.Write(CByte(2)) : W.Write(CShort(v))
             Case Kind.Int4 : W.Write(CByte(4)) : W.Write(CInt(v))
             Case Kind.Int8 : W.Write(CByte(8)) : W.Write(CLng(v))
             Case Kind.Bit : W.Write(CByte(1)) : W.Write(CByte(If(CBool(v), 1, 0)))

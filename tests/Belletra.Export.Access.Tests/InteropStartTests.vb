@@ -26,4 +26,35 @@ Public Class InteropStartTests
         Assert.Equal("Lea Leser|8400", auswahl.Rows(0)("Name1") & "|" & auswahl.Rows(0)("GegenKonto"))
         f.Close()
     End Sub
+
+    ''' <summary>The e-invoice of an invoice: its ebinterface file with the customer and the line, shown in the sending dialog (closed here, nothing sent).</summary>
+    <Fact>
+    Public Sub SendeERechnungWritesTheInvoiceFile()
+        Dim ordner = IO.Path.Combine(IO.Path.GetTempPath(), "eRechnung" & Process.GetCurrentProcess().Id) & "/"
+        Quatero.Basis.App.ProgPfad.DatenPfad = ordner
+        SqlConnect.RunSql("INSERT INTO Adressen (Gruppe, Nummer, SuchName, Name1, eMail) VALUES (1, 602, 'Amt', 'Amt Wien', 'amt@example.at')")
+        SqlConnect.RunSql("INSERT INTO KleinteilKopf (Nummer, Art, Gruppe, KundenNummer, SuchName, Strasse, Ort, PLZ, RechnungNummer, RechungsDatum, Bestelldatum, RechnungsBetrag, ZahlungZiel, Skonto, SkontoZiel) " &
+                          "VALUES (4711, 1, 1, 602, 'Amt', 'Ring 1', 'Wien', '1010', 'RG-4711', GETDATE(), GETDATE(), 21.4, 30, 0.02, 10)")
+        SqlConnect.RunSql("INSERT INTO Kleinteilelemente (KopfNummer, LaufendeNummer, MatchCode, Stueck, Vk1, MwstSatz) VALUES (4711, 1, 'Atlas', 2, 10.7, 0.1)")
+        Dim dialoge As New List(Of String)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each dlg In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso f.Modal).ToList()
+                                       dialoge.Add(dlg.GetType().Name & CStr(If(dlg.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(dlg), ""))) : dlg.Close()
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            Dim start As New Belletra.Export.Access.InteropStart()
+            start.sendeERechnung("4711", True)
+        Finally
+            timer.Dispose()
+        End Try
+        Assert.True(dialoge.SequenceEqual({"frmeRechnung"}), String.Join(vbLf, dialoge))
+        Dim xml = IO.File.ReadAllText(IO.Directory.GetFiles(ordner & "eRechnung").Single())
+        Assert.Contains("<eb:InvoiceNumber>RG-4711</eb:InvoiceNumber>", xml)
+        Assert.Contains("<eb:Street>Ring 1</eb:Street>", xml)
+        Assert.Contains("<eb:Email>amt@example.at</eb:Email>", xml)
+        Assert.Contains("<eb:Description>Atlas</eb:Description>", xml)
+    End Sub
 End Class
