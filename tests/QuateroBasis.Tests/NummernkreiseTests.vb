@@ -2,8 +2,8 @@ Imports Quatero.Basis
 Imports Xunit
 
 ''' <summary>Nummernkreise: the kinds named after their tables draw their own numbers.</summary>
+<Collection("Datenbank")>
 Public Class NummernkreiseTests
-    Implements IClassFixture(Of ServerFixture)
 
     Public Sub New(server As ServerFixture)
         App.Softwarehaus = 1

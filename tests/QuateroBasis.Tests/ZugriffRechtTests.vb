@@ -38,8 +38,8 @@ Public Class ZugriffRechtOhneDatenbankTests
 
 End Class
 
+<Collection("Datenbank")>
 Public Class ZugriffRechtTests
-    Implements IClassFixture(Of ServerFixture)
 
     Public Sub New(server As ServerFixture)
         App.Softwarehaus = 1
@@ -83,4 +83,10 @@ Public Class ZugriffRechtTests
         cmd.ExecuteNonQuery()
     End Sub
 
+End Class
+
+''' <summary>One database for all classes: the base's connections (DbConnect) keep the first server's address.</summary>
+<CollectionDefinition("Datenbank")>
+Public Class DatenbankCollection
+    Implements ICollectionFixture(Of ServerFixture)
 End Class
