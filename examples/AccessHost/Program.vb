@@ -64,7 +64,12 @@ Module Program
                 argumente.Add(Nothing)
             Next
         End If
-        Dim ergebnis As Object = CallByName(klasse, args(2), CallType.Method, argumente.ToArray)
+        ' Mono's reflection finds no member whose name holds a letter beyond ASCII once it ignores case, as Visual Basic's
+        ' late binding always does (CallByName throws MissingMemberException); such a method is invoked directly.
+        Dim direkt = klasse.GetType.GetMethods.FirstOrDefault(Function(x) x.Name.Equals(args(2), StringComparison.OrdinalIgnoreCase) AndAlso x.GetParameters.Length = argumente.Count)
+        Dim ergebnis As Object = If(direkt IsNot Nothing AndAlso args(2).Any(Function(c) AscW(c) > 127),
+            direkt.Invoke(klasse, argumente.Select(Function(a, i) If(a Is Nothing, Nothing, Convert.ChangeType(a, direkt.GetParameters(i).ParameterType))).ToArray),
+            CallByName(klasse, args(2), CallType.Method, argumente.ToArray))
         If ergebnis IsNot Nothing Then Console.WriteLine(ergebnis)
         ' Access keeps running while the part's forms are open (on this thread or the parts' own); so does the host.
         Dim bis As Date = Now.AddSeconds(2)
