@@ -58,7 +58,8 @@ Public Class Engine
     End Sub
 
     ' The catalog views that the code asks (sysobjects, sys.objects, sys.tables, sys.databases,
-    ' INFORMATION_SCHEMA.TABLES/COLUMNS), over SQLite's own catalog; "sys." is read as "sys_".
+    ' INFORMATION_SCHEMA.TABLES/COLUMNS, syscolumns and systypes, with each column's size in bytes as
+    ' SQL Server gives it), over SQLite's own catalog; "sys." is read as "sys_".
     ' The stand-in shows no connection's locks or open transactions to another, so the lock and
     ' transaction views (sys.dm_tran_locks, sys.dm_tran_active_transactions, sys.partitions) are empty.
     Private Const SystemViews = "CREATE TEMP VIEW sysobjects AS SELECT name, rowid AS id, CASE type WHEN 'table' THEN 'U' ELSE 'V' END AS type, CASE type WHEN 'table' THEN 'U' ELSE 'V' END AS xtype FROM sqlite_master WHERE type IN ('table', 'view') AND name NOT LIKE '\_\_%' ESCAPE '\' UNION ALL SELECT name, 100000 + rowid, 'P', 'P' FROM __procs;" &
@@ -68,6 +69,11 @@ Public Class Engine
         "CREATE TEMP VIEW sys_dm_tran_active_transactions AS SELECT NULL AS transaction_id, NULL AS name WHERE 0;" &
         "CREATE TEMP VIEW sys_partitions AS SELECT NULL AS hobt_id, NULL AS object_id WHERE 0;" &
         "CREATE TEMP VIEW sys_databases AS SELECT 'master' AS name, 1 AS database_id UNION ALL SELECT @db, 5;" &
+        "CREATE TEMP VIEW syscolumns AS SELECT id, name, colid, xtype, CASE WHEN xtype IN ('nvarchar', 'nchar') THEN CASE WHEN n > 4000 OR typ LIKE '%(max)' THEN -1 ELSE 2 * n END WHEN xtype IN ('varchar', 'char', 'varbinary', 'binary') THEN CASE WHEN n > 8000 OR typ LIKE '%(max)' THEN -1 ELSE n END " &
+        "WHEN xtype IN ('int', 'real') THEN 4 WHEN xtype = 'smallint' THEN 2 WHEN xtype IN ('tinyint', 'bit') THEN 1 WHEN xtype IN ('decimal', 'numeric') THEN CASE WHEN n <= 9 THEN 5 WHEN n <= 19 THEN 9 WHEN n <= 28 THEN 13 ELSE 17 END WHEN xtype IN ('text', 'ntext', 'image', 'uniqueidentifier') THEN 16 ELSE 8 END AS length " &
+        "FROM (SELECT o.id, c.name, c.cid + 1 AS colid, lower(c.type) AS typ, replace(lower(CASE WHEN instr(c.type, '(') > 0 THEN substr(c.type, 1, instr(c.type, '(') - 1) ELSE c.type END), 'integer', 'int') AS xtype, " &
+        "CASE WHEN instr(c.type, '(') > 0 THEN CAST(substr(c.type, instr(c.type, '(') + 1) AS INTEGER) WHEN lower(c.type) IN ('decimal', 'numeric') THEN 18 ELSE 1 END AS n FROM sysobjects o JOIN pragma_table_info(o.name) c WHERE o.type = 'U');" &
+        "CREATE TEMP VIEW systypes AS SELECT column1 AS name, column1 AS xtype FROM (VALUES ('bigint'), ('binary'), ('bit'), ('char'), ('date'), ('datetime'), ('datetime2'), ('decimal'), ('float'), ('image'), ('int'), ('money'), ('nchar'), ('ntext'), ('numeric'), ('nvarchar'), ('real'), ('rowversion'), ('smalldatetime'), ('smallint'), ('smallmoney'), ('text'), ('time'), ('tinyint'), ('uniqueidentifier'), ('varbinary'), ('varchar'), ('xml'));" &
         "CREATE TEMP VIEW INFORMATION_SCHEMA_TABLES AS SELECT @db AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, name AS TABLE_NAME, CASE type WHEN 'U' THEN 'BASE TABLE' ELSE 'VIEW' END AS TABLE_TYPE FROM sysobjects WHERE type IN ('U', 'V');" &
         "CREATE TEMP VIEW INFORMATION_SCHEMA_COLUMNS AS SELECT @db AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, t.TABLE_NAME, c.name AS COLUMN_NAME, c.cid + 1 AS ORDINAL_POSITION, c.dflt_value AS COLUMN_DEFAULT, CASE c.""notnull"" WHEN 0 THEN 'YES' ELSE 'NO' END AS IS_NULLABLE, lower(c.type) AS DATA_TYPE FROM INFORMATION_SCHEMA_TABLES t JOIN pragma_table_info(t.TABLE_NAME) c"
 

@@ -167,4 +167,18 @@ Public Class ArtikelDatenTests
         Assert.Equal(0, CInt(SqlConnect.DCount("ID", "DatanormDateienEingespielt", "Einspielen<>0")))
     End Sub
 
+    ''' <summary>The imports (004's Excel import, 064's stock import) cut each value to its column's size in bytes, as the catalog gives it.</summary>
+    <Fact>
+    Public Sub TheColumnSizeIsReadFromTheCatalog()
+        ' A failed query shows its error in a message box: it is closed, and the query's exception fails the test.
+        Using Zu As New Timer With {.Interval = 200}
+            AddHandler Zu.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.Close())
+            Zu.Start()
+            Assert.Equal(255, SharedFunktionen.GetFeldLängeFromTable("Text1", "Artikel"))
+            Assert.Equal(510, SharedFunktionen.GetFeldLängeFromTable("Bezeichnung", "Artikel_ExcelMitZuweisung"))
+            Assert.Equal(0, SharedFunktionen.GetFeldLängeFromTable("ArtikelMemo", "Artikel"))
+            Assert.Equal(-1, SharedFunktionen.GetFeldLängeFromTable("Fehlt", "Artikel"))
+        End Using
+    End Sub
+
 End Class
