@@ -2,7 +2,7 @@
 ' 127.0.0.1 that answers WSCall as the online search of 105_LiBraSBiblio (clsKNVAPI) uses it: login
 ' with the access data it was given (a session ID), the title search by EAN or ISBN over the titles
 ' handed to it (Suchart "RechtsUngenau": the number starts with the search value), the found
-' records in the range SatzVon..SatzBis, and logout. Point the setting LiBraSBiblio_KNVWebService
+' records in the range SatzVon..SatzBis (and whether more follow), and logout. Point the setting LiBraSBiblio_KNVWebService
 ' at Url.
 Imports System.IO
 Imports System.Net
@@ -103,7 +103,7 @@ Public Class KnvServer
                 Dim von = Math.Max(1, CInt(If(lesen.Kind("SatzVon")?.Value, "1")))
                 Dim bis = Math.Min(treffer.Count, CInt(If(lesen.Kind("SatzBis")?.Value, treffer.Count.ToString())))
                 antwort.Add(New XElement("Daten",
-                    New XElement("SatzVon", von), New XElement("SatzBis", bis),
+                    New XElement("SatzVon", von), New XElement("SatzBis", bis), New XElement("WeitereVorhanden", If(bis < treffer.Count, "true", "false")),
                     New XElement("Datensaetze", treffer.Skip(von - 1).Take(Math.Max(0, bis - von + 1)).Select(Function(t) New XElement("Record", New XElement("ArtikelDaten", t(2)))))))
             End If
         End If

@@ -1,0 +1,61 @@
+Imports Xunit
+Imports GALRIVIK
+Imports WholesalerSoap
+
+''' <summary>The search window's source buttons, each searching its service's stand-in.</summary>
+Public Class SucheTests
+
+    ''' <summary>
+    ''' The search window in an application domain of its own: the program reads its service
+    ''' addresses from its .config once per start, so each search starts as the program would
+    ''' after the setting was written.
+    ''' </summary>
+    Public Class Suchfenster
+        Inherits MarshalByRefObject
+
+        ''' <summary>Sets up KNV's access, clicks the button with the term and gives the titles found.</summary>
+        Public Function Suchen(knopf As String, begriff As String) As String()
+            With ObjectHandler.Grunddaten.KNVZugang
+                .propOnlineBenutzen = True : .propBenutzer = "buchladen" : .propPassword = "geheim" : .propVerkehrsnummer = "10815"
+            End With
+            ' As after a passed registration check (initBib): the window enters the sources that are set up.
+            Using fenster As New Artikel_Suchen()
+                ObjectHandler.MainForm = fenster
+                ObjectHandler.propArtikel_Filter = New Artikel_Filter()
+                fenster.AddArtikelToForm = CType([Delegate].CreateDelegate(GetType(Artikel_Suchen.Delegate_ArtikeltoForm), fenster, "InsertArtikelIntoForm"), Artikel_Suchen.Delegate_ArtikeltoForm)
+                fenster.SetInfoLeiste = AddressOf fenster.InfoLeisteSetzen
+                fenster.setHighlight = AddressOf fenster.highlightAnzahlGefunden
+                fenster.StopSearch = AddressOf fenster.sucheAnhalten
+                fenster.Show()
+                GetType(Artikel_Suchen).GetMethod("DatenbankenEintragen", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(fenster, Nothing)
+                fenster.Controls.Find("Suchbegriff", True).Single().Text = begriff
+                CType(fenster.Controls.Find("SuchAnbieter", True).Single(), ToolStrip).Items(knopf).PerformClick()
+                Dim ende = Date.Now.AddSeconds(30)
+                Do
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(50)
+                Loop Until (ThreadHandler.checkAllThreadsStoppedBool() AndAlso ArtikelHandler.fertigeArtikel.Count > 0) OrElse Date.Now > ende
+                Return ArtikelHandler.fertigeArtikel.Select(Function(a) a.Titel).ToArray()
+            End Using
+        End Function
+    End Class
+
+    Private Shared Function Suchen(knopf As String, begriff As String) As String()
+        Dim bereich = AppDomain.CreateDomain("Suche", Nothing, AppDomain.CurrentDomain.SetupInformation)
+        Try
+            Return CType(bereich.CreateInstanceAndUnwrap(GetType(Suchfenster).Assembly.FullName, GetType(Suchfenster).FullName), Suchfenster).Suchen(knopf, begriff)
+        Finally
+            AppDomain.Unload(bereich)
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub KNV_findet_Titel_des_Grossisten()
+        Using server As New KnvServer("buchladen", "geheim", "10815")
+            server.AddTitel("9783161484100", "316148410X", "<Titel ID=""08"">Der Process</Titel><EAN ID=""95"">9783161484100</EAN><Verlag ID=""17"">MOHR SIEBECK</Verlag><PreisEurD ID=""A6"">24.90</PreisEurD>")
+            ' The program's setting of the service address (its .config), pointed at this machine.
+            Call New clsApplicationSettings().UpdateServiceReference("KNVSoapBinding", server.Url)
+            Assert.Equal({"Der Process"}, Suchen("cmd_KNV", "9783161484100"))
+        End Using
+    End Sub
+End Class
