@@ -487,9 +487,10 @@ Public Class ISBNStapel
     End Sub
 
     Private Sub grdArtikel_RowsRemoved(sender As Object, e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles grdArtikel.RowsRemoved
-        If Not blnDontKillOnReload Then
+        If Not blnDontKillOnReload AndAlso Not Disposing Then
             ' Removes by index only, assuming one row per event. It is skipped while loadList
-            ' clears the grid.
+            ' clears the grid, and while the window is disposed (Mono's grid removes its rows
+            ' then, which would empty the saved stack).
             listArtikel.RemoveAt(e.RowIndex)
             ShowRowCount()
             SetInfo("Eintrag wurde entfernt.")

@@ -50,6 +50,35 @@ Public Class SucheTests
     End Function
 
     <Fact>
+    Public Sub Einstellungen_speichern_einen_Anbieter_den_der_ISBN_Stapel_anbietet()
+        clsGrunddaten.SaveXMLPath = IO.Path.Combine(IO.Path.GetTempPath(), "galrivik_" & Guid.NewGuid().ToString("N") & ".xml")
+        ObjectHandler.GlobaleVariablen.REG.setNetStart(False)
+        Using fenster As New Artikel_Suchen()
+            ObjectHandler.MainForm = fenster
+            ObjectHandler.propArtikel_Filter = New Artikel_Filter()
+            fenster.Show()
+            Using einstellungen As New frmSettings()
+                einstellungen.Show()
+                For Each feld In {("txt_KNV_Benutzername", "buchladen"), ("txt_KNV_Passwort", "geheim"), ("txt_KNV_Verkehrsnummer", "10815")}
+                    einstellungen.Controls.Find(feld.Item1, True).Single().Text = feld.Item2
+                Next
+                CType(einstellungen.Controls.Find("check_KNV_OnlineBenutzen", True).Single(), CheckBox).Checked = True
+                CType(einstellungen.Controls.Find("cmd_Save", True).Single(), Button).PerformClick()
+            End Using
+            Dim gespeichert = New clsXML().getPropertiesFromXML(clsGrunddaten.SaveXMLPath).KNVZugang
+            Assert.Equal({"buchladen", "geheim", "10815"}, {gespeichert.propBenutzer, gespeichert.propPassword, gespeichert.propVerkehrsnummer})
+            Assert.True(gespeichert.propOnlineBenutzen)
+
+            ' The search window enters the provider (as initBib does after the settings), and the ISBN stack offers its catalogue.
+            GetType(Artikel_Suchen).GetMethod("DatenbankenEintragen", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(fenster, Nothing)
+            Using stapel As New ISBNStapel(fenster, New clsUtils)
+                stapel.Show()
+                Assert.Equal("KNV", stapel.Controls.Find("cmb_Datenbank", True).Single().Text)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub KNV_findet_Titel_des_Grossisten()
         Using server As New KnvServer("buchladen", "geheim", "10815")
             server.AddTitel("9783161484100", "316148410X", "<Titel ID=""08"">Der Process</Titel><EAN ID=""95"">9783161484100</EAN><Verlag ID=""17"">MOHR SIEBECK</Verlag><PreisEurD ID=""A6"">24.90</PreisEurD>")
