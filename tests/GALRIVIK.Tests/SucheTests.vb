@@ -13,11 +13,12 @@ Public Class SucheTests
     Public Class Suchfenster
         Inherits MarshalByRefObject
 
-        ''' <summary>Sets up KNV's access, clicks the button with the term and gives the titles found.</summary>
-        Public Function Suchen(knopf As String, begriff As String) As String()
-            With ObjectHandler.Grunddaten.KNVZugang
-                .propOnlineBenutzen = True : .propBenutzer = "buchladen" : .propPassword = "geheim" : .propVerkehrsnummer = "10815"
-            End With
+        ''' <summary>Sets up the sources' access (Umbreit's address as given), clicks the button with the term and gives the titles found.</summary>
+        Public Function Suchen(knopf As String, begriff As String, umbreitUrl As String) As String()
+            For Each zugang As clsBaseZugang In {ObjectHandler.Grunddaten.KNVZugang, ObjectHandler.Grunddaten.UmbreitZugang}
+                zugang.propOnlineBenutzen = True : zugang.propBenutzer = "buchladen" : zugang.propPassword = "geheim" : zugang.propVerkehrsnummer = "10815"
+            Next
+            ObjectHandler.Grunddaten.UmbreitZugang.propURL = umbreitUrl
             ' As after a passed registration check (initBib): the window enters the sources that are set up.
             Using fenster As New Artikel_Suchen()
                 ObjectHandler.MainForm = fenster
@@ -40,10 +41,10 @@ Public Class SucheTests
         End Function
     End Class
 
-    Private Shared Function Suchen(knopf As String, begriff As String) As String()
+    Private Shared Function Suchen(knopf As String, begriff As String, Optional umbreitUrl As String = "") As String()
         Dim bereich = AppDomain.CreateDomain("Suche", Nothing, AppDomain.CurrentDomain.SetupInformation)
         Try
-            Return CType(bereich.CreateInstanceAndUnwrap(GetType(Suchfenster).Assembly.FullName, GetType(Suchfenster).FullName), Suchfenster).Suchen(knopf, begriff)
+            Return CType(bereich.CreateInstanceAndUnwrap(GetType(Suchfenster).Assembly.FullName, GetType(Suchfenster).FullName), Suchfenster).Suchen(knopf, begriff, umbreitUrl)
         Finally
             AppDomain.Unload(bereich)
         End Try
@@ -85,6 +86,15 @@ Public Class SucheTests
             ' The program's setting of the service address (its .config), pointed at this machine.
             Call New clsApplicationSettings().UpdateServiceReference("KNVSoapBinding", server.Url)
             Assert.Equal({"Der Process"}, Suchen("cmd_KNV", "9783161484100"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Umbreit_findet_Titel_nach_Stichwort()
+        Using server As New UmbreitServer("buchladen", "geheim")
+            server.AddTitel(New Dictionary(Of Integer, String) From {{2, "3-10-048170-9"}, {8, "Mann, Thomas"}, {9, "Der Zauberberg"}, {33, "S. Fischer"}, {67, "9783100481702"}})
+            server.AddTitel(New Dictionary(Of Integer, String) From {{2, "3-16-148410-X"}, {8, "Kafka, Franz"}, {9, "Der Process"}, {67, "9783161484100"}})
+            Assert.Equal({"Der Zauberberg"}, Suchen("cmd_Umbreit", "Zauberberg", server.Url))
         End Using
     End Sub
 End Class
