@@ -27,8 +27,10 @@ Public Class SucheTests
                 fenster.SetInfoLeiste = AddressOf fenster.InfoLeisteSetzen
                 fenster.setHighlight = AddressOf fenster.highlightAnzahlGefunden
                 fenster.StopSearch = AddressOf fenster.sucheAnhalten
+                fenster.Maskenmodus = ObjectHandler.Grunddaten.Allgemein.StandardAnsicht
                 fenster.Show()
                 GetType(Artikel_Suchen).GetMethod("DatenbankenEintragen", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(fenster, Nothing)
+                GetType(Artikel_Suchen).GetMethod("SubFormSetzen", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(fenster, {True, False})
                 fenster.Controls.Find("Suchbegriff", True).Single().Text = begriff
                 CType(fenster.Controls.Find("SuchAnbieter", True).Single(), ToolStrip).Items(knopf).PerformClick()
                 Dim ende = Date.Now.AddSeconds(30)
