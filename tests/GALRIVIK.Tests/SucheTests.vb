@@ -14,7 +14,9 @@ Public Class SucheTests
         Inherits MarshalByRefObject
 
         ''' <summary>Sets up the sources' access (Umbreit's address as given), clicks the button with the term and gives the titles found.</summary>
-        Public Function Suchen(knopf As String, begriff As String, umbreitUrl As String) As String()
+        Public Function Suchen(knopf As String, begriff As String, umbreitUrl As String, librasVerbindung As String) As String()
+            ObjectHandler.Grunddaten.LibrasZugang.LiBrasConnectionString = librasVerbindung
+            ObjectHandler.Grunddaten.LibrasZugang.LiBrasBenutzen = librasVerbindung <> ""
             For Each zugang As clsBaseZugang In {ObjectHandler.Grunddaten.KNVZugang, ObjectHandler.Grunddaten.UmbreitZugang}
                 zugang.propOnlineBenutzen = True : zugang.propBenutzer = "buchladen" : zugang.propPassword = "geheim" : zugang.propVerkehrsnummer = "10815"
             Next
@@ -43,10 +45,10 @@ Public Class SucheTests
         End Function
     End Class
 
-    Private Shared Function Suchen(knopf As String, begriff As String, Optional umbreitUrl As String = "") As String()
+    Private Shared Function Suchen(knopf As String, begriff As String, Optional umbreitUrl As String = "", Optional librasVerbindung As String = "") As String()
         Dim bereich = AppDomain.CreateDomain("Suche", Nothing, AppDomain.CurrentDomain.SetupInformation)
         Try
-            Return CType(bereich.CreateInstanceAndUnwrap(GetType(Suchfenster).Assembly.FullName, GetType(Suchfenster).FullName), Suchfenster).Suchen(knopf, begriff, umbreitUrl)
+            Return CType(bereich.CreateInstanceAndUnwrap(GetType(Suchfenster).Assembly.FullName, GetType(Suchfenster).FullName), Suchfenster).Suchen(knopf, begriff, umbreitUrl, librasVerbindung)
         Finally
             AppDomain.Unload(bereich)
         End Try
@@ -97,6 +99,27 @@ Public Class SucheTests
             server.AddTitel(New Dictionary(Of Integer, String) From {{2, "3-10-048170-9"}, {8, "Mann, Thomas"}, {9, "Der Zauberberg"}, {33, "S. Fischer"}, {67, "9783100481702"}})
             server.AddTitel(New Dictionary(Of Integer, String) From {{2, "3-16-148410-X"}, {8, "Kafka, Franz"}, {9, "Der Process"}, {67, "9783161484100"}})
             Assert.Equal({"Der Zauberberg"}, Suchen("cmd_Umbreit", "Zauberberg", server.Url))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Libras_findet_Artikel_der_Warenwirtschaft()
+        Using server As New ServerFixture()
+            ' The shop's LiBraS database (database/Belletra.sql) beside the stand-in's database.
+            Dim root = AppDomain.CurrentDomain.BaseDirectory
+            While Not IO.File.Exists(IO.Path.Combine(root, "database", "Belletra.sql")) : root = IO.Path.GetDirectoryName(root.TrimEnd("/"c)) : End While
+            Using p = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(root, "bin", "SqlServer", "SqlServer.exe") & """ create """ & IO.Path.Combine(IO.Path.GetTempPath(), "SqlServerTests" & Process.GetCurrentProcess().Id, "libras.db") & """ """ & IO.Path.Combine(root, "database", "Belletra.sql") & """") With {.UseShellExecute = False})
+                p.WaitForExit()
+            End Using
+            Dim verbindung = Quatero.Basis.Datenbank.SqlConnect.ConnectionString.Replace("evrovan", "libras")
+            Using con As New SqlClient.SqlConnection(verbindung)
+                con.Open()
+                Using cmd As New SqlClient.SqlCommand("INSERT INTO Artikel (ISBN, Matchcode, Bezeichnung, Autor, Verlag, VK, MWST) VALUES ('3100481709', 'ZAUBERBERG', 'Der Zauberberg', 'Mann, Thomas', 'S. Fischer', 28, '2'); " &
+                                                      "INSERT INTO Artikel_EAN (Artikelident, EAN) SELECT Artikelident, '9783100481702' FROM Artikel", con)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+            Assert.Equal({"Der Zauberberg"}, Suchen("cmd_Libras", "Zauberberg", librasVerbindung:=verbindung))
         End Using
     End Sub
 End Class
