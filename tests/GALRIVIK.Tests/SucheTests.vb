@@ -1,6 +1,7 @@
 Imports Xunit
 Imports GALRIVIK
 Imports WholesalerSoap
+Imports AbeBooksSearch
 
 ''' <summary>The search window's source buttons, each searching its service's stand-in.</summary>
 Public Class SucheTests
@@ -13,14 +14,14 @@ Public Class SucheTests
     Public Class Suchfenster
         Inherits MarshalByRefObject
 
-        ''' <summary>Sets up the sources' access (Umbreit's address as given), clicks the button with the term and gives the titles found.</summary>
-        Public Function Suchen(knopf As String, begriff As String, umbreitUrl As String, librasVerbindung As String) As String()
+        ''' <summary>Sets up the sources' access (the web services' address as given), clicks the button with the term and gives the titles found.</summary>
+        Public Function Suchen(knopf As String, begriff As String, url As String, librasVerbindung As String) As String()
             ObjectHandler.Grunddaten.LibrasZugang.LiBrasConnectionString = librasVerbindung
             ObjectHandler.Grunddaten.LibrasZugang.LiBrasBenutzen = librasVerbindung <> ""
-            For Each zugang As clsBaseZugang In {ObjectHandler.Grunddaten.KNVZugang, ObjectHandler.Grunddaten.UmbreitZugang}
+            For Each zugang As clsBaseZugang In {ObjectHandler.Grunddaten.KNVZugang, ObjectHandler.Grunddaten.UmbreitZugang, ObjectHandler.Grunddaten.ZVABZugang}
                 zugang.propOnlineBenutzen = True : zugang.propBenutzer = "buchladen" : zugang.propPassword = "geheim" : zugang.propVerkehrsnummer = "10815"
+                zugang.propURL = url : zugang.propMaxHits = "20"
             Next
-            ObjectHandler.Grunddaten.UmbreitZugang.propURL = umbreitUrl
             ' As after a passed registration check (initBib): the window enters the sources that are set up.
             Using fenster As New Artikel_Suchen()
                 ObjectHandler.MainForm = fenster
@@ -45,10 +46,10 @@ Public Class SucheTests
         End Function
     End Class
 
-    Private Shared Function Suchen(knopf As String, begriff As String, Optional umbreitUrl As String = "", Optional librasVerbindung As String = "") As String()
+    Private Shared Function Suchen(knopf As String, begriff As String, Optional url As String = "", Optional librasVerbindung As String = "") As String()
         Dim bereich = AppDomain.CreateDomain("Suche", Nothing, AppDomain.CurrentDomain.SetupInformation)
         Try
-            Return CType(bereich.CreateInstanceAndUnwrap(GetType(Suchfenster).Assembly.FullName, GetType(Suchfenster).FullName), Suchfenster).Suchen(knopf, begriff, umbreitUrl, librasVerbindung)
+            Return CType(bereich.CreateInstanceAndUnwrap(GetType(Suchfenster).Assembly.FullName, GetType(Suchfenster).FullName), Suchfenster).Suchen(knopf, begriff, url, librasVerbindung)
         Finally
             AppDomain.Unload(bereich)
         End Try
@@ -120,6 +121,15 @@ Public Class SucheTests
                 End Using
             End Using
             Assert.Equal({"Der Zauberberg"}, Suchen("cmd_Libras", "Zauberberg", librasVerbindung:=verbindung))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AbeBooks_findet_Angebote_der_Antiquariate()
+        Using server As New AbeBooksServer()
+            server.AddBuch(New Dictionary(Of String, String) From {{"bookId", "4711"}, {"title", "Der Zauberberg"}, {"author", "Mann, Thomas"}, {"publisherName", "S. Fischer"}, {"isbn13", "9783100481702"}, {"totalListingPrice", "12.50"}, {"vendorCurrency", "EUR"}, {"vendorName", "Antiquariat am Markt"}})
+            server.AddBuch(New Dictionary(Of String, String) From {{"bookId", "4712"}, {"title", "Der Process"}, {"author", "Kafka, Franz"}, {"totalListingPrice", "8.00"}, {"vendorCurrency", "EUR"}})
+            Assert.Equal({"Der Zauberberg"}, Suchen("cmd_AbeBooks", "Zauberberg", server.Url))
         End Using
     End Sub
 End Class
