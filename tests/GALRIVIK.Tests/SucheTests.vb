@@ -2,6 +2,7 @@ Imports Xunit
 Imports GALRIVIK
 Imports WholesalerSoap
 Imports AbeBooksSearch
+Imports BuchfreundSearch
 
 ''' <summary>The search window's source buttons, each searching its service's stand-in.</summary>
 Public Class SucheTests
@@ -18,7 +19,7 @@ Public Class SucheTests
         Public Function Suchen(knopf As String, begriff As String, url As String, librasVerbindung As String) As String()
             ObjectHandler.Grunddaten.LibrasZugang.LiBrasConnectionString = librasVerbindung
             ObjectHandler.Grunddaten.LibrasZugang.LiBrasBenutzen = librasVerbindung <> ""
-            For Each zugang As clsBaseZugang In {ObjectHandler.Grunddaten.KNVZugang, ObjectHandler.Grunddaten.UmbreitZugang, ObjectHandler.Grunddaten.ZVABZugang}
+            For Each zugang As clsBaseZugang In {ObjectHandler.Grunddaten.KNVZugang, ObjectHandler.Grunddaten.UmbreitZugang, ObjectHandler.Grunddaten.ZVABZugang, ObjectHandler.Grunddaten.BuchfreundZugang}
                 zugang.propOnlineBenutzen = True : zugang.propBenutzer = "buchladen" : zugang.propPassword = "geheim" : zugang.propVerkehrsnummer = "10815"
                 zugang.propURL = url : zugang.propMaxHits = "20"
             Next
@@ -130,6 +131,15 @@ Public Class SucheTests
             server.AddBuch(New Dictionary(Of String, String) From {{"bookId", "4711"}, {"title", "Der Zauberberg"}, {"author", "Mann, Thomas"}, {"publisherName", "S. Fischer"}, {"isbn13", "9783100481702"}, {"totalListingPrice", "12.50"}, {"vendorCurrency", "EUR"}, {"vendorName", "Antiquariat am Markt"}})
             server.AddBuch(New Dictionary(Of String, String) From {{"bookId", "4712"}, {"title", "Der Process"}, {"author", "Kafka, Franz"}, {"totalListingPrice", "8.00"}, {"vendorCurrency", "EUR"}})
             Assert.Equal({"Der Zauberberg"}, Suchen("cmd_AbeBooks", "Zauberberg", server.Url))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Buchfreund_findet_Angebote_des_Marktplatzes()
+        Using server As New BuchfreundServer()
+            server.AddAngebot(New Dictionary(Of Integer, String) From {{0, "9783100481702"}, {1, "Mann, Thomas"}, {2, "Der Zauberberg"}, {5, "S. Fischer"}, {9, "12.50"}, {10, "EUR"}, {14, "Antiquariat am Markt"}})
+            server.AddAngebot(New Dictionary(Of Integer, String) From {{0, "9783161484100"}, {1, "Kafka, Franz"}, {2, "Der Process"}, {9, "8.00"}, {10, "EUR"}})
+            Assert.Equal({"Der Zauberberg"}, Suchen("cmd_Buchfreund", "Zauberberg", server.Url))
         End Using
     End Sub
 End Class
