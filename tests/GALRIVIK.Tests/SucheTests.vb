@@ -3,6 +3,7 @@ Imports GALRIVIK
 Imports WholesalerSoap
 Imports AbeBooksSearch
 Imports BuchfreundSearch
+Imports BratavanKatalog
 
 ''' <summary>The search window's source buttons, each searching its service's stand-in.</summary>
 Public Class SucheTests
@@ -17,9 +18,12 @@ Public Class SucheTests
 
         ''' <summary>Sets up the sources' access (the web services' address as given), clicks the button with the term and gives the titles found.</summary>
         Public Function Suchen(knopf As String, begriff As String, url As String, librasVerbindung As String) As String()
+            ' The catalogue service's address is a setting of the program.
+            Dim einstellungen = GetType(Artikel_Suchen).Assembly.GetType("GALRIVIK.My.MySettings").GetProperty("Default").GetValue(Nothing)
+            einstellungen("GALRIVIK_Bratavan_Katalog") = url
             ObjectHandler.Grunddaten.LibrasZugang.LiBrasConnectionString = librasVerbindung
             ObjectHandler.Grunddaten.LibrasZugang.LiBrasBenutzen = librasVerbindung <> ""
-            For Each zugang As clsBaseZugang In {ObjectHandler.Grunddaten.KNVZugang, ObjectHandler.Grunddaten.UmbreitZugang, ObjectHandler.Grunddaten.ZVABZugang, ObjectHandler.Grunddaten.BuchfreundZugang}
+            For Each zugang As clsBaseZugang In {ObjectHandler.Grunddaten.KNVZugang, ObjectHandler.Grunddaten.UmbreitZugang, ObjectHandler.Grunddaten.ZVABZugang, ObjectHandler.Grunddaten.BuchfreundZugang, ObjectHandler.Grunddaten.KOEZugang}
                 zugang.propOnlineBenutzen = True : zugang.propBenutzer = "buchladen" : zugang.propPassword = "geheim" : zugang.propVerkehrsnummer = "10815"
                 zugang.propURL = url : zugang.propMaxHits = "20"
             Next
@@ -140,6 +144,15 @@ Public Class SucheTests
             server.AddAngebot(New Dictionary(Of Integer, String) From {{0, "9783100481702"}, {1, "Mann, Thomas"}, {2, "Der Zauberberg"}, {5, "S. Fischer"}, {9, "12.50"}, {10, "EUR"}, {14, "Antiquariat am Markt"}})
             server.AddAngebot(New Dictionary(Of Integer, String) From {{0, "9783161484100"}, {1, "Kafka, Franz"}, {2, "Der Process"}, {9, "8.00"}, {10, "EUR"}})
             Assert.Equal({"Der Zauberberg"}, Suchen("cmd_Buchfreund", "Zauberberg", server.Url))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub KOE_findet_Titel_im_Katalog()
+        Using server As New KatalogServer("buchladen", "geheim")
+            server.AddTitel(New LiBraSBiblio.Bratavan.XkatInfo With {.Id = "4711", .Text = "Der Zauberberg", .Vlg = "S. Fischer", .Ean = "9783100481702"})
+            server.AddTitel(New LiBraSBiblio.Bratavan.XkatInfo With {.Id = "4712", .Text = "Der Process", .Vlg = "Mohr Siebeck", .Ean = "9783161484100"})
+            Assert.Equal({"Der Zauberberg"}, Suchen("cmd_KOE", "Zauberberg", server.Url))
         End Using
     End Sub
 End Class

@@ -14,9 +14,10 @@ Namespace My
             End Get
         End Property
 
-        ''' <summary>Catalogue service of the Bratavan wholesaler (Bratavan.Katalog).</summary>
+        ''' <summary>Catalogue service of the Bratavan wholesaler (Bratavan.Katalog, whose constructor takes it
+        ''' as its address and throws on an empty one; the default is GALRIVIK's).</summary>
         <Global.System.Configuration.UserScopedSettingAttribute(),
-         Global.System.Configuration.DefaultSettingValueAttribute("")>
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8087/webservice/soap/katalog")>
         Public Property LiBraSBiblio_Bratavan_Katalog() As String
             Get
                 Return CType(Me("LiBraSBiblio_Bratavan_Katalog"), String)
