@@ -6,29 +6,19 @@
 ' maxresults, as <Book> elements with the fields given. Point the AbeBooks access's URL (its
 ' setting) at Url.
 Imports System.Net
-Imports System.Net.Sockets
 Imports System.Text
-Imports System.Threading
 
 Public Class AbeBooksServer
-    Implements IDisposable
+    Inherits WholesalerSoap.LokalerHttpServer
 
-    Private ReadOnly Listener As New HttpListener
     Private ReadOnly Buecher As New List(Of Dictionary(Of String, String))
 
     ''' <summary>The search address, http://127.0.0.1:port/search? on a free port.</summary>
     Public ReadOnly Property Url As String
 
     Public Sub New()
-        Dim probe As New TcpListener(IPAddress.Loopback, 0)
-        probe.Start()
-        Dim basis = "http://127.0.0.1:" & CType(probe.LocalEndpoint, IPEndPoint).Port & "/"
-        probe.Stop()
-        Url = basis & "search?"
-        Listener.Prefixes.Add(basis)
-        Listener.Start()
-        Dim t As New Thread(AddressOf Bedienen) With {.IsBackground = True}
-        t.Start()
+        MyBase.New("")
+        Url = Basis & "search?"
     End Sub
 
     ''' <summary>Adds a book by its fields (bookId, title, author, publisherName, isbn13, totalListingPrice, vendorCurrency, ...).</summary>
@@ -38,32 +28,16 @@ Public Class AbeBooksServer
         End SyncLock
     End Sub
 
-    Private Sub Bedienen()
-        While Listener.IsListening
-            Dim ctx As HttpListenerContext
-            Try
-                ctx = Listener.GetContext()
-            Catch ex As Exception
-                Exit While
-            End Try
-            Dim kriterien As New List(Of (String, String))
-            For Each teil In ctx.Request.Url.Query.TrimStart("?"c).Split("&"c)
-                Dim kv = teil.Split({"="c}, 2)
-                If kv.Length = 2 Then kriterien.Add((kv(0).ToLowerInvariant(), Uri.UnescapeDataString(kv(1).Replace("+", " "))))
-            Next
-            Dim hoechstens = CInt(Val(kriterien.FirstOrDefault(Function(k) k.Item1 = "maxresults").Item2))
-            Dim treffer As List(Of Dictionary(Of String, String))
-            SyncLock Buecher
-                treffer = Buecher.Where(Function(b) kriterien.All(Function(k) Passt(b, k.Item1, k.Item2))).Take(hoechstens).ToList()
-            End SyncLock
-            Dim antwort As New XElement("searchResults", New XElement("resultCount", treffer.Count),
-                treffer.Select(Function(b) New XElement("Book", b.Select(Function(f) New XElement(f.Key, f.Value)))))
-            Dim bytes = Encoding.UTF7.GetBytes(antwort.ToString(SaveOptions.DisableFormatting))
-            ctx.Response.ContentType = "text/xml"
-            ctx.Response.ContentLength64 = bytes.Length
-            ctx.Response.OutputStream.Write(bytes, 0, bytes.Length)
-            ctx.Response.Close()
-        End While
+    Protected Overrides Sub Antworten(ctx As HttpListenerContext)
+        Dim kriterien = Parameter(ctx)
+        Dim hoechstens = CInt(Val(kriterien.FirstOrDefault(Function(k) k.Item1 = "maxresults").Item2))
+        Dim treffer As List(Of Dictionary(Of String, String))
+        SyncLock Buecher
+            treffer = Buecher.Where(Function(b) kriterien.All(Function(k) Passt(b, k.Item1, k.Item2))).Take(hoechstens).ToList()
+        End SyncLock
+        Dim antwort As New XElement("searchResults", New XElement("resultCount", treffer.Count),
+            treffer.Select(Function(b) New XElement("Book", b.Select(Function(f) New XElement(f.Key, f.Value)))))
+        Senden(ctx, Encoding.UTF7.GetBytes(antwort.ToString(SaveOptions.DisableFormatting)), "text/xml")
     End Sub
 
     Private Shared Function Passt(b As Dictionary(Of String, String), name As String, wert As String) As Boolean
@@ -78,8 +52,4 @@ Public Class AbeBooksServer
         End Select
         Return wert.Split({" "c}, StringSplitOptions.RemoveEmptyEntries).All(Function(w) felder.Any(Function(f) b.ContainsKey(f) AndAlso b(f).IndexOf(w, StringComparison.OrdinalIgnoreCase) >= 0))
     End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Listener.Close()
-    End Sub
 End Class

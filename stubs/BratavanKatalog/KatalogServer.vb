@@ -5,24 +5,19 @@
 ' the hit count in Qry.Total. Of the statement's fields "XX: (value)", ST, SK, VT and TI (each word
 ' in the title or publisher), VL (publisher) and NR (the EAN, or its ISBN-10 digits) are applied,
 ' others not. Point the setting GALRIVIK_Bratavan_Katalog at Url.
-Imports System.IO
 Imports System.Net
-Imports System.Net.Sockets
 Imports System.Text
 Imports System.Text.RegularExpressions
-Imports System.Threading
 Imports System.Xml.Serialization
 Imports LiBraSBiblio.Bratavan
 
 Public Class KatalogServer
-    Implements IDisposable
+    Inherits WholesalerSoap.LokalerHttpServer
 
-    Private Shared ReadOnly Soap As XNamespace = "http://schemas.xmlsoap.org/soap/envelope/"
     Private Const Ns As String = "http://hahnkamp.de/webservice/wsdl"
     Private Shared ReadOnly Anfrage As New XmlSerializer(GetType(XkatCallParam), New XmlRootAttribute("XkatCallParam") With {.Namespace = Ns})
     Private Shared ReadOnly Antwort As New XmlSerializer(GetType(XkatCallResponse), New XmlRootAttribute("XkatCallResponse") With {.Namespace = Ns})
 
-    Private ReadOnly Listener As New HttpListener
     Private ReadOnly Benutzer, Passwort As String
     Private ReadOnly Titel As New List(Of XkatInfo)
     Private ReadOnly Sitzungen As New HashSet(Of String)
@@ -31,15 +26,9 @@ Public Class KatalogServer
     Public ReadOnly Property Url As String
 
     Public Sub New(Benutzer As String, Passwort As String)
+        MyBase.New("katalog/")
         Me.Benutzer = Benutzer : Me.Passwort = Passwort
-        Dim probe As New TcpListener(IPAddress.Loopback, 0)
-        probe.Start()
-        Url = "http://127.0.0.1:" & CType(probe.LocalEndpoint, IPEndPoint).Port & "/katalog/"
-        probe.Stop()
-        Listener.Prefixes.Add(Url)
-        Listener.Start()
-        Dim t As New Thread(AddressOf Bedienen) With {.IsBackground = True}
-        t.Start()
+        Url = Basis & "katalog/"
     End Sub
 
     ''' <summary>Adds a title (its Text, Vlg, Ean, Id, ...).</summary>
@@ -49,32 +38,15 @@ Public Class KatalogServer
         End SyncLock
     End Sub
 
-    Private Sub Bedienen()
-        While Listener.IsListening
-            Dim ctx As HttpListenerContext
-            Try
-                ctx = Listener.GetContext()
-            Catch ex As Exception
-                Exit While
-            End Try
-            Dim body As XElement
-            Try
-                Dim param = CType(Anfrage.Deserialize(XDocument.Load(ctx.Request.InputStream).Descendants().First(Function(e) e.Name.LocalName = "XkatCallParam").CreateReader()), XkatCallParam)
+    Protected Overrides Sub Antworten(ctx As HttpListenerContext)
+        SoapAntworten(ctx, "XkatCallParam",
+            Function(aufruf)
                 Dim doc As New XDocument
                 Using w = doc.CreateWriter()
-                    Antwort.Serialize(w, XkatCall(param))
+                    Antwort.Serialize(w, XkatCall(CType(Anfrage.Deserialize(aufruf.CreateReader()), XkatCallParam)))
                 End Using
-                body = doc.Root
-            Catch ex As Exception
-                body = New XElement(Soap + "Fault", New XElement("faultcode", "soap:Client"), New XElement("faultstring", ex.Message))
-                ctx.Response.StatusCode = 500
-            End Try
-            Dim bytes = Encoding.UTF8.GetBytes(New XElement(Soap + "Envelope", New XAttribute(XNamespace.Xmlns + "soap", Soap), New XElement(Soap + "Body", body)).ToString(SaveOptions.DisableFormatting))
-            ctx.Response.ContentType = "text/xml; charset=utf-8"
-            ctx.Response.ContentLength64 = bytes.Length
-            ctx.Response.OutputStream.Write(bytes, 0, bytes.Length)
-            ctx.Response.Close()
-        End While
+                Return doc.Root
+            End Function)
     End Sub
 
     Private Function XkatCall(p As XkatCallParam) As XkatCallResponse
@@ -116,8 +88,4 @@ Public Class KatalogServer
                 Return True
         End Select
     End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Listener.Close()
-    End Sub
 End Class

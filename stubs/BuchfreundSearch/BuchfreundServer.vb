@@ -7,29 +7,19 @@
 ' closing empty line, or "Keinen Datensatz gefunden" in the third line. Point the Buchfreund
 ' access's URL (its setting) at Url.
 Imports System.Net
-Imports System.Net.Sockets
 Imports System.Text
-Imports System.Threading
 
 Public Class BuchfreundServer
-    Implements IDisposable
+    Inherits WholesalerSoap.LokalerHttpServer
 
-    Private ReadOnly Listener As New HttpListener
     Private ReadOnly Angebote As New List(Of String())
 
     ''' <summary>The search address, http://127.0.0.1:port/suche? on a free port.</summary>
     Public ReadOnly Property Url As String
 
     Public Sub New()
-        Dim probe As New TcpListener(IPAddress.Loopback, 0)
-        probe.Start()
-        Dim basis = "http://127.0.0.1:" & CType(probe.LocalEndpoint, IPEndPoint).Port & "/"
-        probe.Stop()
-        Url = basis & "suche?"
-        Listener.Prefixes.Add(basis)
-        Listener.Start()
-        Dim t As New Thread(AddressOf Bedienen) With {.IsBackground = True}
-        t.Start()
+        MyBase.New("")
+        Url = Basis & "suche?"
     End Sub
 
     ''' <summary>Adds an offer by its fields (see the top of the file).</summary>
@@ -43,31 +33,15 @@ Public Class BuchfreundServer
         End SyncLock
     End Sub
 
-    Private Sub Bedienen()
-        While Listener.IsListening
-            Dim ctx As HttpListenerContext
-            Try
-                ctx = Listener.GetContext()
-            Catch ex As Exception
-                Exit While
-            End Try
-            Dim kriterien As New List(Of (String, String))
-            For Each teil In ctx.Request.Url.Query.TrimStart("?"c).Split("&"c)
-                Dim kv = teil.Split({"="c}, 2)
-                If kv.Length = 2 Then kriterien.Add((kv(0).ToLowerInvariant(), Uri.UnescapeDataString(kv(1).Replace("+", " "))))
-            Next
-            Dim treffer As List(Of String())
-            SyncLock Angebote
-                treffer = Angebote.Where(Function(a) kriterien.All(Function(k) Passt(a, k.Item1, k.Item2))).ToList()
-            End SyncLock
-            Dim antwort = "Buchfreund" & vbLf & treffer.Count & " Treffer" & vbLf &
-                If(treffer.Count = 0, "Keinen Datensatz gefunden" & vbLf, String.Concat(treffer.Select(Function(a) String.Join("~", a) & vbLf)))
-            Dim bytes = Encoding.GetEncoding("iso-8859-1").GetBytes(antwort)
-            ctx.Response.ContentType = "text/plain; charset=iso-8859-1"
-            ctx.Response.ContentLength64 = bytes.Length
-            ctx.Response.OutputStream.Write(bytes, 0, bytes.Length)
-            ctx.Response.Close()
-        End While
+    Protected Overrides Sub Antworten(ctx As HttpListenerContext)
+        Dim kriterien = Parameter(ctx)
+        Dim treffer As List(Of String())
+        SyncLock Angebote
+            treffer = Angebote.Where(Function(a) kriterien.All(Function(k) Passt(a, k.Item1, k.Item2))).ToList()
+        End SyncLock
+        Dim antwort = "Buchfreund" & vbLf & treffer.Count & " Treffer" & vbLf &
+            If(treffer.Count = 0, "Keinen Datensatz gefunden" & vbLf, String.Concat(treffer.Select(Function(a) String.Join("~", a) & vbLf)))
+        Senden(ctx, Encoding.GetEncoding("iso-8859-1").GetBytes(antwort), "text/plain; charset=iso-8859-1")
     End Sub
 
     Private Shared Function Passt(a As String(), name As String, wert As String) As Boolean
@@ -82,8 +56,4 @@ Public Class BuchfreundServer
         End Select
         Return wert.Split({" "c}, StringSplitOptions.RemoveEmptyEntries).All(Function(w) felder.Any(Function(i) a(i).IndexOf(w, StringComparison.OrdinalIgnoreCase) >= 0))
     End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Listener.Close()
-    End Sub
 End Class

@@ -4,19 +4,14 @@
 ' handed to it (Suchart "RechtsUngenau": the number starts with the search value), the found
 ' records in the range SatzVon..SatzBis (and whether more follow), and logout. Point the setting LiBraSBiblio_KNVWebService
 ' at Url.
-Imports System.IO
 Imports System.Net
-Imports System.Net.Sockets
 Imports System.Text
-Imports System.Threading
 
 Public Class KnvServer
-    Implements IDisposable
+    Inherits LokalerHttpServer
 
-    Private Shared ReadOnly Soap As XNamespace = "http://schemas.xmlsoap.org/soap/envelope/"
     Private Shared ReadOnly Ws As XNamespace = "http://ws.pcbis.de/"
 
-    Private ReadOnly Listener As New HttpListener
     Private ReadOnly Benutzer, Passwort, VKN As String
     Private ReadOnly Titel As New List(Of String())   ' EAN, ISBN, record (ArtikelDaten)
     Private ReadOnly Sitzungen As New HashSet(Of String)
@@ -27,15 +22,9 @@ Public Class KnvServer
     Public Property Aufrufe As Integer
 
     Public Sub New(Benutzer As String, Passwort As String, VKN As String)
+        MyBase.New("knv/")
         Me.Benutzer = Benutzer : Me.Passwort = Passwort : Me.VKN = VKN
-        Dim probe As New TcpListener(IPAddress.Loopback, 0)
-        probe.Start()
-        Url = "http://127.0.0.1:" & CType(probe.LocalEndpoint, IPEndPoint).Port & "/knv/"
-        probe.Stop()
-        Listener.Prefixes.Add(Url)
-        Listener.Start()
-        Dim t As New Thread(AddressOf Bedienen) With {.IsBackground = True}
-        t.Start()
+        Url = Basis & "knv/"
     End Sub
 
     ''' <summary>Adds a title: its EAN, ISBN-10 and its record in the service's title format.</summary>
@@ -45,28 +34,8 @@ Public Class KnvServer
         End SyncLock
     End Sub
 
-    Private Sub Bedienen()
-        While Listener.IsListening
-            Dim ctx As HttpListenerContext
-            Try
-                ctx = Listener.GetContext()
-            Catch ex As Exception
-                Exit While
-            End Try
-            Dim antwort As XElement
-            Try
-                Dim req = XDocument.Load(ctx.Request.InputStream)
-                antwort = WSCall(req.Descendants().First(Function(e) e.Name.LocalName = "wscallParam"))
-            Catch ex As Exception
-                antwort = New XElement(Soap + "Fault", New XElement("faultcode", "soap:Client"), New XElement("faultstring", ex.Message))
-                ctx.Response.StatusCode = 500
-            End Try
-            Dim bytes = Encoding.UTF8.GetBytes(New XElement(Soap + "Envelope", New XAttribute(XNamespace.Xmlns + "soap", Soap), New XElement(Soap + "Body", antwort)).ToString(SaveOptions.DisableFormatting))
-            ctx.Response.ContentType = "text/xml; charset=utf-8"
-            ctx.Response.ContentLength64 = bytes.Length
-            ctx.Response.OutputStream.Write(bytes, 0, bytes.Length)
-            ctx.Response.Close()
-        End While
+    Protected Overrides Sub Antworten(ctx As HttpListenerContext)
+        SoapAntworten(ctx, "wscallParam", AddressOf WSCall)
     End Sub
 
     Private Function WSCall(p As XElement) As XElement
@@ -114,10 +83,6 @@ Public Class KnvServer
         antwort.Add(New XElement("FehlerMeldung", New XElement("Fehlernummer", nummer), New XElement("Fehlertext", text)))
         Return antwort
     End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Listener.Close()
-    End Sub
 End Class
 
 Friend Module XmlKind

@@ -7,14 +7,11 @@
 ' page>|Suchergebnis: <hits>|", then one line per record of 100 "|"-separated fields, lines
 ' separated by CR. Point the Umbreit access's URL (its setting) at Url.
 Imports System.Net
-Imports System.Net.Sockets
 Imports System.Text
-Imports System.Threading
 
 Public Class UmbreitServer
-    Implements IDisposable
+    Inherits LokalerHttpServer
 
-    Private ReadOnly Listener As New HttpListener
     Private ReadOnly Benutzer, Passwort As String
     Private ReadOnly Titel As New List(Of String())
 
@@ -22,15 +19,9 @@ Public Class UmbreitServer
     Public ReadOnly Property Url As String
 
     Public Sub New(Benutzer As String, Passwort As String)
+        MyBase.New("umbreit/")
         Me.Benutzer = Benutzer : Me.Passwort = Passwort
-        Dim probe As New TcpListener(IPAddress.Loopback, 0)
-        probe.Start()
-        Url = "http://127.0.0.1:" & CType(probe.LocalEndpoint, IPEndPoint).Port & "/umbreit/"
-        probe.Stop()
-        Listener.Prefixes.Add(Url)
-        Listener.Start()
-        Dim t As New Thread(AddressOf Bedienen) With {.IsBackground = True}
-        t.Start()
+        Url = Basis & "umbreit/"
     End Sub
 
     ''' <summary>Adds a title by its fields (2 ISBN, 8 author, 9 title, 10 subtitle, 33 publisher, 67 EAN, ...).</summary>
@@ -44,45 +35,32 @@ Public Class UmbreitServer
         End SyncLock
     End Sub
 
-    Private Sub Bedienen()
-        While Listener.IsListening
-            Dim ctx As HttpListenerContext
-            Try
-                ctx = Listener.GetContext()
-            Catch ex As Exception
-                Exit While
-            End Try
-            Dim p As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
-            For Each teil In ctx.Request.Url.Query.TrimStart("?"c).Split("&"c)
-                Dim kv = teil.Split({"="c}, 2)
-                If kv(0) <> "" Then p(kv(0)) = Uri.UnescapeDataString(If(kv.Length > 1, kv(1), "").Replace("+", " "))
-            Next
-            Dim antwort As String
-            Dim angemeldet = Wert(p, "anmeldename") = Benutzer AndAlso Wert(p, "passwort") = Passwort
-            If ctx.Request.Url.AbsolutePath.EndsWith("Login") Then
-                antwort = If(angemeldet, Guid.NewGuid().ToString("N"), "ERROR: Anmeldung fehlgeschlagen")
-            ElseIf Not ctx.Request.Url.AbsolutePath.EndsWith("getpageex") Then
-                ctx.Response.StatusCode = 404
-                antwort = ""
-            ElseIf Not angemeldet Then
-                antwort = "count:0|Suchergebnis: 0|ERROR: Anmeldung fehlgeschlagen"
-            Else
-                Dim treffer As List(Of String())
-                SyncLock Titel
-                    treffer = Titel.Where(Function(t) Passt(t, p)).ToList()
-                End SyncLock
-                Dim von = CInt(Val(Wert(p, "offset")))
-                Dim anzahl = CInt(Val(If(Wert(p, "count"), "10")))
-                Dim seite = treffer.Skip(von).Take(anzahl).ToList()
-                antwort = "count:" & seite.Count & "|Suchergebnis: " & treffer.Count & "|" &
-                    String.Concat(seite.Select(Function(t) vbCr & String.Join("|", t)))
-            End If
-            Dim bytes = Encoding.UTF7.GetBytes(antwort)
-            ctx.Response.ContentType = "text/plain"
-            ctx.Response.ContentLength64 = bytes.Length
-            ctx.Response.OutputStream.Write(bytes, 0, bytes.Length)
-            ctx.Response.Close()
-        End While
+    Protected Overrides Sub Antworten(ctx As HttpListenerContext)
+        Dim p As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+        For Each x In Parameter(ctx)
+            p(x.Name) = x.Wert
+        Next
+        Dim antwort As String
+        Dim angemeldet = Wert(p, "anmeldename") = Benutzer AndAlso Wert(p, "passwort") = Passwort
+        If ctx.Request.Url.AbsolutePath.EndsWith("Login") Then
+            antwort = If(angemeldet, Guid.NewGuid().ToString("N"), "ERROR: Anmeldung fehlgeschlagen")
+        ElseIf Not ctx.Request.Url.AbsolutePath.EndsWith("getpageex") Then
+            ctx.Response.StatusCode = 404
+            antwort = ""
+        ElseIf Not angemeldet Then
+            antwort = "count:0|Suchergebnis: 0|ERROR: Anmeldung fehlgeschlagen"
+        Else
+            Dim treffer As List(Of String())
+            SyncLock Titel
+                treffer = Titel.Where(Function(t) Passt(t, p)).ToList()
+            End SyncLock
+            Dim von = CInt(Val(Wert(p, "offset")))
+            Dim anzahl = CInt(Val(If(Wert(p, "count"), "10")))
+            Dim seite = treffer.Skip(von).Take(anzahl).ToList()
+            antwort = "count:" & seite.Count & "|Suchergebnis: " & treffer.Count & "|" &
+                String.Concat(seite.Select(Function(t) vbCr & String.Join("|", t)))
+        End If
+        Senden(ctx, Encoding.UTF7.GetBytes(antwort), "text/plain")
     End Sub
 
     Private Shared Function Wert(p As Dictionary(Of String, String), name As String) As String
@@ -102,8 +80,4 @@ Public Class UmbreitServer
         Next
         Return True
     End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Listener.Close()
-    End Sub
 End Class
